@@ -1,0 +1,16 @@
+Imports ClassesSelleRioNet.Configuracoes
+
+Namespace ClassesSelleRioNet
+''' <summary>
+''' Plain cancellation data; no field is validated or required here.
+''' </summary>
+Public Class CancelamentoNFCe
+
+    Public Property ChaveAcesso As String
+    Public Property Protocolo As String
+    Public Property UFCodigoIBGE As Integer
+    Public Property CNPJ As String
+
+
+End Class
+End Namespace

@@ -1,0 +1,12 @@
+Imports System.Windows.Forms
+
+Namespace ClassesSelleRioNet
+''' <summary>
+''' This module field is shared process-wide and stays Nothing until a sector is assigned.
+''' </summary>
+Public Module GlobaisSetores
+
+    Public SetorSelecionado As SetorTO
+
+End Module
+End Namespace

@@ -1,0 +1,699 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FRM_Cadastro_IPS_Gradual
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Descartar substituições de formulário para limpar a lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+    Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager
+    Friend WithEvents barMenu As DevExpress.XtraBars.Bar
+    Friend WithEvents cboMenuOperacoes As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuNovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents btnMenuCancelar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuGravar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExcluir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuFocoPesquisa As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents imlMenu As System.Windows.Forms.ImageList
+    Friend WithEvents dlfMenu As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents btnAnterior As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnProximo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFim As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents lblRodaPe As DevExpress.XtraEditors.LabelControl
+
+    'Exigido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents txtOperador As System.Windows.Forms.Label
+    Friend WithEvents lblOperador As System.Windows.Forms.Label
+    Friend WithEvents txtCodigo As Controles.TextoNumerico
+    Friend WithEvents lblCodigo As System.Windows.Forms.Label
+    Friend WithEvents panelDataGrid As System.Windows.Forms.Panel
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents btRestaurar As Stimulsoft.Controls.StiButton
+    Friend WithEvents cBoxPesquisa As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents txtBuscaRapida As Controles.TextoNumerico
+    Friend WithEvents btFiltrar As Stimulsoft.Controls.StiButton
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemImageComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtDataAtualizacao As System.Windows.Forms.Label
+    Friend WithEvents lblDataAtualizacao As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblNome As System.Windows.Forms.Label
+    Friend WithEvents txtNome As Controles.TextoNumerico
+    Friend WithEvents Col_Terminal As DevExpress.XtraGrid.Columns.GridColumn
+    Protected WithEvents Col_IP As DevExpress.XtraGrid.Columns.GridColumn
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Cadastro_IPS_Gradual))
+        Me.txtOperador = New System.Windows.Forms.Label()
+        Me.lblOperador = New System.Windows.Forms.Label()
+        Me.txtCodigo = New Controles.TextoNumerico()
+        Me.lblCodigo = New System.Windows.Forms.Label()
+        Me.panelDataGrid = New System.Windows.Forms.Panel()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.btRestaurar = New Stimulsoft.Controls.StiButton()
+        Me.cBoxPesquisa = New Stimulsoft.Controls.StiComboBox()
+        Me.btFiltrar = New Stimulsoft.Controls.StiButton()
+        Me.txtBuscaRapida = New Controles.TextoNumerico()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.txtNome = New Controles.TextoNumerico()
+        Me.lblNome = New System.Windows.Forms.Label()
+        Me.txtDataAtualizacao = New System.Windows.Forms.Label()
+        Me.lblDataAtualizacao = New System.Windows.Forms.Label()
+        Me.GridControl2 = New DevExpress.XtraGrid.GridControl()
+        Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.Col_Terminal = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.Col_IP = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemImageComboBox1 = New DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox()
+        Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.barMenu = New DevExpress.XtraBars.Bar()
+        Me.cboMenuOperacoes = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuNovo = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuCancelar = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuGravar = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExcluir = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuFocoPesquisa = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnAnterior = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnProximo = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnFim = New DevExpress.XtraBars.BarButtonItem()
+        Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.lblRodaPe = New DevExpress.XtraEditors.LabelControl()
+        Me.panelDataGrid.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageComboBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        'txtOperador
+        Me.txtOperador.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtOperador.ForeColor = System.Drawing.Color.Navy
+        Me.txtOperador.Location = New System.Drawing.Point(264, 30)
+        Me.txtOperador.Name = "txtOperador"
+        Me.txtOperador.Size = New System.Drawing.Size(168, 12)
+        Me.txtOperador.TabIndex = 215
+        Me.txtOperador.Text = "MARIA SOUZA"
+        Me.txtOperador.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        'lblOperador
+        Me.lblOperador.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblOperador.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblOperador.Location = New System.Drawing.Point(208, 30)
+        Me.lblOperador.Name = "lblOperador"
+        Me.lblOperador.Size = New System.Drawing.Size(104, 12)
+        Me.lblOperador.TabIndex = 213
+        Me.lblOperador.Text = "Operador:"
+        Me.lblOperador.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        'txtCodigo
+        Me.txtCodigo.AutoCompletar = Controles.TextoNumerico.SimNao.Sim
+        Me.txtCodigo.BackColor = System.Drawing.Color.White
+        Me.txtCodigo.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Amarelo
+        Me.txtCodigo.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtCodigo.Foco = Controles.TextoNumerico.TipoGotFocus.Normal
+        Me.txtCodigo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCodigo.ForeColor = System.Drawing.Color.Navy
+        Me.txtCodigo.Formatacao = Controles.TextoNumerico.TipoFormatacao.Texto
+        Me.txtCodigo.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtCodigo.Location = New System.Drawing.Point(16, 72)
+        Me.txtCodigo.MaxLength = 50
+        Me.txtCodigo.MostrarMensagem = True
+        Me.txtCodigo.Name = "txtCodigo"
+        Me.txtCodigo.Size = New System.Drawing.Size(152, 20)
+        Me.txtCodigo.TabIndex = 0
+        Me.txtCodigo.Tag = "OBRIGATORIO"
+        Me.txtCodigo.Text = "5100"
+        'lblCodigo
+        Me.lblCodigo.BackColor = System.Drawing.Color.Transparent
+        Me.lblCodigo.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblCodigo.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblCodigo.Location = New System.Drawing.Point(16, 56)
+        Me.lblCodigo.Name = "lblCodigo"
+        Me.lblCodigo.Size = New System.Drawing.Size(48, 12)
+        Me.lblCodigo.TabIndex = 156
+        Me.lblCodigo.Text = "Terminal"
+        Me.lblCodigo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        'panelDataGrid
+        Me.panelDataGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.panelDataGrid.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.panelDataGrid.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.panelDataGrid.Controls.Add(Me.GroupBox2)
+        Me.panelDataGrid.Controls.Add(Me.GroupBox1)
+        Me.panelDataGrid.Controls.Add(Me.GridControl2)
+        Me.panelDataGrid.Location = New System.Drawing.Point(12, 41)
+        Me.panelDataGrid.Name = "panelDataGrid"
+        Me.panelDataGrid.Size = New System.Drawing.Size(502, 450)
+        Me.panelDataGrid.TabIndex = 0
+        'GroupBox2
+        Me.GroupBox2.Controls.Add(Me.btRestaurar)
+        Me.GroupBox2.Controls.Add(Me.cBoxPesquisa)
+        Me.GroupBox2.Controls.Add(Me.btFiltrar)
+        Me.GroupBox2.Controls.Add(Me.txtBuscaRapida)
+        Me.GroupBox2.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.GroupBox2.Location = New System.Drawing.Point(10, 120)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(480, 48)
+        Me.GroupBox2.TabIndex = 1
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = " Busca"
+        Me.GroupBox2.Visible = False
+        'btRestaurar
+        Me.btRestaurar.BackColor = System.Drawing.Color.Transparent
+        Me.btRestaurar.Image = Nothing
+        Me.btRestaurar.Location = New System.Drawing.Point(419, 16)
+        Me.btRestaurar.Name = "btRestaurar"
+        Me.btRestaurar.Size = New System.Drawing.Size(48, 22)
+        Me.btRestaurar.TabIndex = 3
+        Me.btRestaurar.Text = "Todos"
+        Me.btRestaurar.UseVisualStyleBackColor = False
+        Me.btRestaurar.Visible = False
+        'cBoxPesquisa
+        Me.cBoxPesquisa.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cBoxPesquisa.ForeColor = System.Drawing.Color.Navy
+        Me.cBoxPesquisa.Items.AddRange(New Object() {"Código Setor", "Setor"})
+        Me.cBoxPesquisa.Location = New System.Drawing.Point(208, 17)
+        Me.cBoxPesquisa.Name = "cBoxPesquisa"
+        Me.cBoxPesquisa.Size = New System.Drawing.Size(144, 22)
+        Me.cBoxPesquisa.TabIndex = 1
+        'btFiltrar
+        Me.btFiltrar.BackColor = System.Drawing.Color.Transparent
+        Me.btFiltrar.Image = Nothing
+        Me.btFiltrar.Location = New System.Drawing.Point(363, 16)
+        Me.btFiltrar.Name = "btFiltrar"
+        Me.btFiltrar.Size = New System.Drawing.Size(48, 22)
+        Me.btFiltrar.TabIndex = 2
+        Me.btFiltrar.Text = "Filtrar"
+        Me.btFiltrar.UseVisualStyleBackColor = False
+        'txtBuscaRapida
+        Me.txtBuscaRapida.AutoCompletar = Controles.TextoNumerico.SimNao.Sim
+        Me.txtBuscaRapida.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Amarelo
+        Me.txtBuscaRapida.EnterTab = Controles.TextoNumerico.SimNao.Nao
+        Me.txtBuscaRapida.Foco = Controles.TextoNumerico.TipoGotFocus.SelecionaTudo
+        Me.txtBuscaRapida.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtBuscaRapida.ForeColor = System.Drawing.Color.Navy
+        Me.txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.Texto
+        Me.txtBuscaRapida.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtBuscaRapida.Location = New System.Drawing.Point(16, 17)
+        Me.txtBuscaRapida.MaxLength = 100
+        Me.txtBuscaRapida.MostrarMensagem = True
+        Me.txtBuscaRapida.Name = "txtBuscaRapida"
+        Me.txtBuscaRapida.Size = New System.Drawing.Size(152, 21)
+        Me.txtBuscaRapida.TabIndex = 0
+        'GroupBox1
+        Me.GroupBox1.Controls.Add(Me.txtNome)
+        Me.GroupBox1.Controls.Add(Me.txtOperador)
+        Me.GroupBox1.Controls.Add(Me.lblOperador)
+        Me.GroupBox1.Controls.Add(Me.txtCodigo)
+        Me.GroupBox1.Controls.Add(Me.lblCodigo)
+        Me.GroupBox1.Controls.Add(Me.lblNome)
+        Me.GroupBox1.Controls.Add(Me.txtDataAtualizacao)
+        Me.GroupBox1.Controls.Add(Me.lblDataAtualizacao)
+        Me.GroupBox1.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.GroupBox1.Location = New System.Drawing.Point(10, 10)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(480, 104)
+        Me.GroupBox1.TabIndex = 0
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = " Cadastro"
+        'txtNome
+        Me.txtNome.AutoCompletar = Controles.TextoNumerico.SimNao.Sim
+        Me.txtNome.BackColor = System.Drawing.Color.White
+        Me.txtNome.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Amarelo
+        Me.txtNome.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtNome.Foco = Controles.TextoNumerico.TipoGotFocus.Normal
+        Me.txtNome.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtNome.ForeColor = System.Drawing.Color.Navy
+        Me.txtNome.Formatacao = Controles.TextoNumerico.TipoFormatacao.Texto
+        Me.txtNome.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtNome.Location = New System.Drawing.Point(208, 72)
+        Me.txtNome.MaxLength = 50
+        Me.txtNome.MostrarMensagem = True
+        Me.txtNome.Name = "txtNome"
+        Me.txtNome.Size = New System.Drawing.Size(256, 20)
+        Me.txtNome.TabIndex = 1
+        Me.txtNome.Tag = "OBRIGATORIO"
+        Me.txtNome.Text = "NAO SEI O QUE ESCREVER AQUI"
+        'lblNome
+        Me.lblNome.BackColor = System.Drawing.Color.Transparent
+        Me.lblNome.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblNome.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblNome.Location = New System.Drawing.Point(208, 56)
+        Me.lblNome.Name = "lblNome"
+        Me.lblNome.Size = New System.Drawing.Size(56, 12)
+        Me.lblNome.TabIndex = 225
+        Me.lblNome.Text = "IP"
+        Me.lblNome.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        'txtDataAtualizacao
+        Me.txtDataAtualizacao.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataAtualizacao.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataAtualizacao.Location = New System.Drawing.Point(112, 30)
+        Me.txtDataAtualizacao.Name = "txtDataAtualizacao"
+        Me.txtDataAtualizacao.Size = New System.Drawing.Size(80, 12)
+        Me.txtDataAtualizacao.TabIndex = 223
+        Me.txtDataAtualizacao.Text = "10/06/2005"
+        Me.txtDataAtualizacao.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        'lblDataAtualizacao
+        Me.lblDataAtualizacao.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDataAtualizacao.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblDataAtualizacao.Location = New System.Drawing.Point(16, 30)
+        Me.lblDataAtualizacao.Name = "lblDataAtualizacao"
+        Me.lblDataAtualizacao.Size = New System.Drawing.Size(104, 12)
+        Me.lblDataAtualizacao.TabIndex = 222
+        Me.lblDataAtualizacao.Text = "Data Atualização:"
+        Me.lblDataAtualizacao.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        'GridControl2
+        Me.GridControl2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControl2.Location = New System.Drawing.Point(10, 121)
+        Me.GridControl2.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControl2.MainView = Me.GridView2
+        Me.GridControl2.Name = "GridControl2"
+        Me.GridControl2.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageComboBox1})
+        Me.GridControl2.Size = New System.Drawing.Size(480, 322)
+        Me.GridControl2.TabIndex = 2
+        Me.GridControl2.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView2, Me.GridView3})
+        'GridView2
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(247, 251, 255)
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(154, 190, 243)
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(247, 251, 255)
+        Me.GridView2.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView2.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(231, 242, 254)
+        Me.GridView2.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(62, 109, 185)
+        Me.GridView2.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(59, 97, 156)
+        Me.GridView2.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView2.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(49, 106, 197)
+        Me.GridView2.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(62, 109, 185)
+        Me.GridView2.Appearance.GroupPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupRow.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupRow.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView2.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(106, 153, 228)
+        Me.GridView2.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(208, 224, 251)
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(99, 127, 196)
+        Me.GridView2.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(249, 252, 255)
+        Me.GridView2.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(88, 129, 185)
+        Me.GridView2.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView2.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView2.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.Row.Options.UseBackColor = True
+        Me.GridView2.Appearance.Row.Options.UseForeColor = True
+        Me.GridView2.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(69, 126, 217)
+        Me.GridView2.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(99, 127, 196)
+        Me.GridView2.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView2.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.Col_Terminal, Me.Col_IP})
+        Me.GridView2.CustomizationFormBounds = New System.Drawing.Rectangle(806, 491, 208, 154)
+        Me.GridView2.GridControl = Me.GridControl2
+        Me.GridView2.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.Hidden
+        Me.GridView2.GroupPanelText = "Clique no cabeçalho da coluna, arraste e solte aqui pra agrupar."
+        Me.GridView2.GroupRowHeight = 0
+        Me.GridView2.Name = "GridView2"
+        Me.GridView2.OptionsBehavior.AllowIncrementalSearch = True
+        Me.GridView2.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView2.OptionsNavigation.UseTabKey = False
+        Me.GridView2.OptionsPrint.PrintDetails = True
+        Me.GridView2.OptionsPrint.PrintFilterInfo = True
+        Me.GridView2.OptionsPrint.PrintPreview = True
+        Me.GridView2.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView2.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView2.OptionsView.ShowFooter = True
+        Me.GridView2.OptionsView.ShowGroupPanel = False
+        Me.GridView2.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView2.OptionsView.ShowIndicator = False
+        Me.GridView2.PaintStyleName = "MixedXP"
+        Me.GridView2.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.Col_Terminal, DevExpress.Data.ColumnSortOrder.Ascending)})
+        'Col_Terminal
+        Me.Col_Terminal.AppearanceCell.Options.UseTextOptions = True
+        Me.Col_Terminal.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_Terminal.AppearanceHeader.Options.UseTextOptions = True
+        Me.Col_Terminal.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_Terminal.Caption = "Terminal"
+        Me.Col_Terminal.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.Col_Terminal.FieldName = "Terminal"
+        Me.Col_Terminal.Name = "Col_Terminal"
+        Me.Col_Terminal.OptionsColumn.AllowEdit = False
+        Me.Col_Terminal.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[False]
+        Me.Col_Terminal.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Col_Terminal.OptionsColumn.ReadOnly = True
+        Me.Col_Terminal.OptionsFilter.AllowAutoFilter = False
+        Me.Col_Terminal.OptionsFilter.AllowFilter = False
+        Me.Col_Terminal.Visible = True
+        Me.Col_Terminal.VisibleIndex = 0
+        Me.Col_Terminal.Width = 150
+        'Col_IP
+        Me.Col_IP.Caption = "IP"
+        Me.Col_IP.FieldName = "IP"
+        Me.Col_IP.Name = "Col_IP"
+        Me.Col_IP.OptionsColumn.AllowEdit = False
+        Me.Col_IP.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Col_IP.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Col_IP.OptionsColumn.ReadOnly = True
+        Me.Col_IP.OptionsFilter.AllowAutoFilter = False
+        Me.Col_IP.OptionsFilter.AllowFilter = False
+        Me.Col_IP.Visible = True
+        Me.Col_IP.VisibleIndex = 1
+        Me.Col_IP.Width = 328
+        'RepositoryItemImageComboBox1
+        Me.RepositoryItemImageComboBox1.AutoHeight = False
+        Me.RepositoryItemImageComboBox1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageComboBox1.Items.AddRange(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() {New DevExpress.XtraEditors.Controls.ImageComboBoxItem("", True, 1)})
+        Me.RepositoryItemImageComboBox1.Name = "RepositoryItemImageComboBox1"
+        'GridView3
+        Me.GridView3.GridControl = Me.GridControl2
+        Me.GridView3.Name = "GridView3"
+        'bmrMenu
+        Me.bmrMenu.AllowShowToolbarsPopup = False
+        Me.bmrMenu.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.barMenu})
+        Me.bmrMenu.DockControls.Add(Me.barDockControlTop)
+        Me.bmrMenu.DockControls.Add(Me.barDockControlBottom)
+        Me.bmrMenu.DockControls.Add(Me.barDockControlLeft)
+        Me.bmrMenu.DockControls.Add(Me.barDockControlRight)
+        Me.bmrMenu.Form = Me
+        Me.bmrMenu.Images = Me.imlMenu
+        Me.bmrMenu.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.cboMenuOperacoes, Me.btnMenuNovo, Me.btnMenuCancelar, Me.btnMenuGravar, Me.btnMenuExcluir, Me.btnMenuFocoPesquisa, Me.btnAnterior, Me.btnProximo, Me.btnFim})
+        Me.bmrMenu.LargeImages = Me.imlMenu
+        Me.bmrMenu.MaxItemId = 9
+        'barMenu
+        Me.barMenu.BarAppearance.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.barMenu.BarAppearance.Normal.Options.UseForeColor = True
+        Me.barMenu.BarItemHorzIndent = 8
+        Me.barMenu.BarItemVertIndent = 1
+        Me.barMenu.BarName = "Tools"
+        Me.barMenu.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Top
+        Me.barMenu.DockCol = 0
+        Me.barMenu.DockRow = 0
+        Me.barMenu.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.barMenu.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.cboMenuOperacoes, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnAnterior), New DevExpress.XtraBars.LinkPersistInfo(Me.btnProximo), New DevExpress.XtraBars.LinkPersistInfo(Me.btnFim)})
+        Me.barMenu.OptionsBar.AllowQuickCustomization = False
+        Me.barMenu.OptionsBar.DrawDragBorder = False
+        Me.barMenu.OptionsBar.MultiLine = True
+        Me.barMenu.OptionsBar.UseWholeRow = True
+        Me.barMenu.Text = "Tools"
+        'cboMenuOperacoes
+        Me.cboMenuOperacoes.Caption = "&Operações"
+        Me.cboMenuOperacoes.Id = 0
+        Me.cboMenuOperacoes.ImageIndex = 0
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.BackColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.BorderColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.BackColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.BorderColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.ForeColor = System.Drawing.Color.Red
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Normal.BorderColor = System.Drawing.Color.Lime
+        Me.cboMenuOperacoes.ItemAppearance.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.ItemAppearance.Normal.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Normal.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.BackColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.BorderColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.BackColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.BorderColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.Options.UseFont = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.BackColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.BorderColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.BackColor = System.Drawing.Color.FromArgb(192, 0, 192)
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.BorderColor = System.Drawing.Color.FromArgb(255, 255, 192)
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.BackColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.BorderColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.Options.UseForeColor = True
+        Me.cboMenuOperacoes.LargeImageIndex = 0
+        Me.cboMenuOperacoes.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuNovo), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuCancelar), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuGravar), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExcluir), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuFocoPesquisa)})
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Disabled.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Disabled.Options.UseForeColor = True
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Hovered.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Hovered.Options.UseForeColor = True
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.BackColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.BackColor2 = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.BorderColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.Options.UseFont = True
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.Options.UseForeColor = True
+        Me.cboMenuOperacoes.MenuAppearance.MenuBar.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.MenuBar.Options.UseForeColor = True
+        Me.cboMenuOperacoes.MenuAppearance.MenuCaption.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.MenuCaption.Options.UseForeColor = True
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.BackColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.BackColor2 = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.BorderColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.Options.UseBackColor = True
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.Options.UseForeColor = True
+        Me.cboMenuOperacoes.MenuAppearance.SideStripNonRecent.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.SideStripNonRecent.Options.UseForeColor = True
+        Me.cboMenuOperacoes.Name = "cboMenuOperacoes"
+        Me.cboMenuOperacoes.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        'btnMenuNovo
+        Me.btnMenuNovo.Caption = "Inserir Nova Ficha"
+        Me.btnMenuNovo.Id = 1
+        Me.btnMenuNovo.ItemAppearance.Disabled.ForeColor = System.Drawing.Color.Navy
+        Me.btnMenuNovo.ItemAppearance.Disabled.Options.UseForeColor = True
+        Me.btnMenuNovo.ItemAppearance.Hovered.ForeColor = System.Drawing.Color.Navy
+        Me.btnMenuNovo.ItemAppearance.Hovered.Options.UseForeColor = True
+        Me.btnMenuNovo.ItemAppearance.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.btnMenuNovo.ItemAppearance.Normal.Options.UseForeColor = True
+        Me.btnMenuNovo.ItemAppearance.Pressed.ForeColor = System.Drawing.Color.Navy
+        Me.btnMenuNovo.ItemAppearance.Pressed.Options.UseForeColor = True
+        Me.btnMenuNovo.ItemInMenuAppearance.Disabled.ForeColor = System.Drawing.Color.Navy
+        Me.btnMenuNovo.ItemInMenuAppearance.Disabled.Options.UseForeColor = True
+        Me.btnMenuNovo.ItemInMenuAppearance.Hovered.ForeColor = System.Drawing.Color.Navy
+        Me.btnMenuNovo.ItemInMenuAppearance.Hovered.Options.UseForeColor = True
+        Me.btnMenuNovo.ItemInMenuAppearance.Normal.BorderColor = System.Drawing.Color.Navy
+        Me.btnMenuNovo.ItemInMenuAppearance.Normal.Options.UseBorderColor = True
+        Me.btnMenuNovo.ItemInMenuAppearance.Pressed.ForeColor = System.Drawing.Color.Navy
+        Me.btnMenuNovo.ItemInMenuAppearance.Pressed.Options.UseForeColor = True
+        Me.btnMenuNovo.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F3)
+        Me.btnMenuNovo.Name = "btnMenuNovo"
+        'btnMenuCancelar
+        Me.btnMenuCancelar.Caption = "Cancelar Operação"
+        Me.btnMenuCancelar.Enabled = False
+        Me.btnMenuCancelar.Id = 2
+        Me.btnMenuCancelar.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F4)
+        Me.btnMenuCancelar.Name = "btnMenuCancelar"
+        'btnMenuGravar
+        Me.btnMenuGravar.Caption = "Gravar Dados na Ficha"
+        Me.btnMenuGravar.Id = 3
+        Me.btnMenuGravar.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F5)
+        Me.btnMenuGravar.Name = "btnMenuGravar"
+        'btnMenuExcluir
+        Me.btnMenuExcluir.Caption = "Elimina Ficha"
+        Me.btnMenuExcluir.Id = 4
+        Me.btnMenuExcluir.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F6)
+        Me.btnMenuExcluir.Name = "btnMenuExcluir"
+        'btnMenuFocoPesquisa
+        Me.btnMenuFocoPesquisa.Caption = "Foco Busca"
+        Me.btnMenuFocoPesquisa.Id = 5
+        Me.btnMenuFocoPesquisa.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F7)
+        Me.btnMenuFocoPesquisa.Name = "btnMenuFocoPesquisa"
+        'btnAnterior
+        Me.btnAnterior.Caption = "&Anterior"
+        Me.btnAnterior.Id = 6
+        Me.btnAnterior.ImageIndex = 2
+        Me.btnAnterior.Name = "btnAnterior"
+        Me.btnAnterior.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        'btnProximo
+        Me.btnProximo.Caption = "&Próximo"
+        Me.btnProximo.Id = 7
+        Me.btnProximo.ImageIndex = 3
+        Me.btnProximo.Name = "btnProximo"
+        Me.btnProximo.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        'btnFim
+        Me.btnFim.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.btnFim.Caption = "&Fim"
+        Me.btnFim.Id = 8
+        Me.btnFim.ImageIndex = 1
+        Me.btnFim.Name = "btnFim"
+        Me.btnFim.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        'barDockControlTop
+        Me.barDockControlTop.CausesValidation = False
+        Me.barDockControlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.barDockControlTop.Location = New System.Drawing.Point(0, 0)
+        Me.barDockControlTop.Size = New System.Drawing.Size(522, 37)
+        'barDockControlBottom
+        Me.barDockControlBottom.CausesValidation = False
+        Me.barDockControlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.barDockControlBottom.Location = New System.Drawing.Point(0, 518)
+        Me.barDockControlBottom.Size = New System.Drawing.Size(522, 0)
+        'barDockControlLeft
+        Me.barDockControlLeft.CausesValidation = False
+        Me.barDockControlLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.barDockControlLeft.Location = New System.Drawing.Point(0, 37)
+        Me.barDockControlLeft.Size = New System.Drawing.Size(0, 481)
+        'barDockControlRight
+        Me.barDockControlRight.CausesValidation = False
+        Me.barDockControlRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.barDockControlRight.Location = New System.Drawing.Point(522, 37)
+        Me.barDockControlRight.Size = New System.Drawing.Size(0, 481)
+        'imlMenu
+        Me.imlMenu.ImageStream = CType(resources.GetObject("imlMenu.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imlMenu.TransparentColor = System.Drawing.Color.Transparent
+        Me.imlMenu.Images.SetKeyName(0, "Check.png")
+        Me.imlMenu.Images.SetKeyName(1, "127.bmp")
+        Me.imlMenu.Images.SetKeyName(2, "62.bmp")
+        Me.imlMenu.Images.SetKeyName(3, "44.bmp")
+        'dlfMenu
+        Me.dlfMenu.LookAndFeel.SkinName = "TaldaviaMisterChefSkindefault"
+        'lblRodaPe
+        Me.lblRodaPe.Appearance.BackColor = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.lblRodaPe.Appearance.BackColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.lblRodaPe.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.lblRodaPe.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblRodaPe.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.lblRodaPe.Location = New System.Drawing.Point(0, 498)
+        Me.lblRodaPe.Name = "lblRodaPe"
+        Me.lblRodaPe.Size = New System.Drawing.Size(532, 22)
+        Me.lblRodaPe.TabIndex = 84
+        Me.lblRodaPe.Text = "  F3 - Inserir   |   F4 - Cancelar   |   F5 - Gravar   |   F6 - Excluir   |   F7 - Foco Busca   "
+        'FRM_Cadastro_IPS_Gradual
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(166, 198, 239)
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(522, 518)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.lblRodaPe)
+        Me.Controls.Add(Me.panelDataGrid)
+        Me.Controls.Add(Me.barDockControlLeft)
+        Me.Controls.Add(Me.barDockControlRight)
+        Me.Controls.Add(Me.barDockControlBottom)
+        Me.Controls.Add(Me.barDockControlTop)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FRM_Cadastro_IPS_Gradual"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Cadastro de Terminais IP"
+        Me.panelDataGrid.ResumeLayout(False)
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox2.PerformLayout()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageComboBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

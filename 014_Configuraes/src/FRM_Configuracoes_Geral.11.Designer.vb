@@ -1,0 +1,50 @@
+Partial Class FRM_Configuracoes_Geral
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents chkBoqueta_Imprimir_Balcao_Copa6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Balcao_Copa5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Balcao_Copa4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Balcao_Copa7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Entrega_Copa10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Entrega_Copa9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Entrega_Copa8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Entrega_Copa6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Entrega_Copa5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Entrega_Copa4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Entrega_Copa7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Balcao_Fiscal_Copa10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Balcao_Fiscal_Copa9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Balcao_Fiscal_Copa8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Balcao_Fiscal_Copa6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Balcao_Fiscal_Copa5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Balcao_Fiscal_Copa4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBoqueta_Imprimir_Balcao_Fiscal_Copa7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PnIdentificaConsumidor As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents chkConta_Texto_Identifica_Consumidor As Controles.TextoNumerico
+    Friend WithEvents chkConta_Identificar_Consumidor As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkConta_Alertar_Repique_Dinheiro As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCaixa_Imprimir_Detalhes_Comissoes As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CbNome As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents gbox15 As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents btnRecarrega As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtLoja As Controles.TextoNumerico
+    Friend WithEvents chkCompleto As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents gboxPeriferico As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents gboxRede As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents txtPerifericos_Serie_ECF As Controles.TextoNumerico
+    Friend WithEvents lblSerieECF As System.Windows.Forms.Label
+    Friend WithEvents BtTestaDisplay As Stimulsoft.Controls.StiButton
+    Friend WithEvents BtTestaBalanca As Stimulsoft.Controls.StiButton
+    Friend WithEvents BtTestaPinPadPendura As Stimulsoft.Controls.StiButton
+    Friend WithEvents StiGroupBox11 As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents chkControle_Copia_Clientes_Local As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkControle_Copia_Dados_Local As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents TabPage_Config_Monitor As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents StiGroupBox12 As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents pnlMonitorEntrega As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents pnlMonitorBalcao As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents pnlMonitorCartao As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents pnlMonitorMesa As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents chkMonitor_Imprimir_Mesa_Copa10 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,50 @@
+Partial Class FRM_Configuracoes_Geral
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents chkMonitor_Imprimir_Balcao_Copa5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Balcao_Copa4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Balcao_Copa7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Balcao_Copa3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Balcao_Copa2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Balcao_Nenhum As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Balcao_Cozinha As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Balcao_Bar As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Balcao_Copa As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Balcao As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega_Copa10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega_Copa9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega_Copa8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega_Copa6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega_Copa5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega_Copa4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega_Copa7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega_Copa3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega_Copa2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega_Cozinha As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega_Bar As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega_Copa As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMonitor_Imprimir_Entrega_Nenhum As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkVendas_Trazer_Itens_Como_Transferidos As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkControle_Fornecedor_Obrigatorio_Cadastro_Produtos As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents pnlMonitorStatioKDS As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents cbBar As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbCozinha As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbNenhum As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbCopa As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbCopa2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbCopa3 As System.Windows.Forms.NumericUpDown
+End Class

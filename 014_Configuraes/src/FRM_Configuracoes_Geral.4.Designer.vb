@@ -1,0 +1,53 @@
+Partial Class FRM_Configuracoes_Geral
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents chkControle_Nao_Usar_Mesas As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkPerifericos_Controle_Abertura_Gaveta As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkPerifericos_NaoImprimir_Codigo_Interno_NoCupom As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkPerifericos_Imprimir_Conferencia_Produtos As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cbPerifericos_Etiqueta_Balanca As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents cbPerifericos_PinPad_Pendura As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents cbPerifericos_Display_Torre As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents cbPerifericos_Modelo_Gaveta As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents cbPerifericos_Modelo_ECF As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents txtVendas_NDiasPendura As Controles.TextoNumerico
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents txtVendas_Numeracao_Final_Mesa As Controles.TextoNumerico
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents txtVendas_Numeracao_Inicial_Mesa As Controles.TextoNumerico
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents chkVendas_Enter_Para_Cardapio As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkVendas_Codigo_Barras As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkVendas_Cobrar_Fracoes_Pelo_Preco_Maior As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkVendas_Pedir_Senha_Cancelamento As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkVendas_Pedir_Atendente As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkVendas_Cobrar_Servico As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtVendas_Valor_Servico As Controles.TextoNumerico
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents chkVendas_Nao_Arrendondar_UmTerco_Relatorios As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkVendas_Ocultar_Detalhes_Mapa As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkVendas_Cabecalho_Pedido As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkVendas_Nao_Imprimir_ProdutosF3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkVendas_Bloquear_Enter_Mapa As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents chkConta_NaoPermitir_Fechamento_F5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkConta_NaoPermitir_Fechamento_F4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents cbVendas_Busca_Padrao_Pedura As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents chkVendas_Pedir_Senha_Pendura As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtVendas_Texto_Servico As Controles.TextoNumerico
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents TabPage_Config_Geral As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents PnBoquetaMesa As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents PnBoquetaCartao As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents PnBoquetaBalcao As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents PnBoquetaEntrega As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents StiGroupBox5 As Stimulsoft.Controls.StiGroupBox
+    Friend WithEvents txtCartao_Consumacao_Homem As Controles.TextoNumerico
+    Friend WithEvents lblConsumacaoHomem As System.Windows.Forms.Label
+End Class

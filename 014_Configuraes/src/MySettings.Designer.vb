@@ -1,0 +1,84 @@
+Option Strict On
+Option Explicit On
+
+
+<Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
+ Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "12.0.0.0"),  _
+ Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+Partial Friend NotInheritable Class MySettings
+    Inherits Global.System.Configuration.ApplicationSettingsBase
+    
+    Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()),MySettings)
+    
+#Region "Funcionalidade de Salvamento Automático de Minhas Configurações"
+#If _MyType = "WindowsForms" Then
+    Private Shared addedHandler As Boolean
+
+    Private Shared addedHandlerLockObject As New Object
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Private Shared Sub AutoSaveSettings(ByVal sender As Global.System.Object, ByVal e As Global.System.EventArgs)
+        If My.Application.SaveMySettingsOnExit Then
+            My.Settings.Save()
+        End If
+    End Sub
+#End If
+#End Region
+    
+    Public Shared ReadOnly Property [Default]() As MySettings
+        Get
+            
+#If _MyType = "WindowsForms" Then
+               If Not addedHandler Then
+                    SyncLock addedHandlerLockObject
+                        If Not addedHandler Then
+                            AddHandler My.Application.Shutdown, AddressOf AutoSaveSettings
+                            addedHandler = True
+                        End If
+                    End SyncLock
+                End If
+#End If
+            Return defaultInstance
+        End Get
+    End Property
+    
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("http://www.servicos-telsarex.example/Service_TELSAREX/TELSAREXService.asmx")>  _
+    Public ReadOnly Property Configuracoes_ServicoSiteTELSAREX_Service1() As String
+        Get
+            Return CType(Me("Configuracoes_ServicoSiteTELSAREX_Service1"),String)
+        End Get
+    End Property
+    
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("http://10.22.20.129:10012/TELSAREXService.asmx")>  _
+    Public ReadOnly Property Configuracoes_ServicoSiteTELSAREX_Alternativo_Service1() As String
+        Get
+            Return CType(Me("Configuracoes_ServicoSiteTELSAREX_Alternativo_Service1"),String)
+        End Get
+    End Property
+    
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("http://10.22.20.129:10012/TELSAREXService.asmx")>  _
+    Public ReadOnly Property Configuracoes_ServicoSiteTELSAREX_Alternativo1_Service1() As String
+        Get
+            Return CType(Me("Configuracoes_ServicoSiteTELSAREX_Alternativo1_Service1"),String)
+        End Get
+    End Property
+    
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("http://www.servicos-telsarex.example/Service_TELSAREX/TELSAREXService.asmx")>  _
+    Public ReadOnly Property Configuracoes_ServicoSiteTELSAREX1_Service1() As String
+        Get
+            Return CType(Me("Configuracoes_ServicoSiteTELSAREX1_Service1"),String)
+        End Get
+    End Property
+End Class

@@ -1,0 +1,16 @@
+using EmissorEletronico.Enum;
+
+namespace EmissorEletronico.Common.Tributos
+{
+    /// <summary>
+    /// PIS for one item; the CST decides how base and rate apply.
+    /// </summary>
+    public class PisDTO : BaseDTO
+    {
+        public PisCofinsCstDTO CST { get; set; }
+        public TipoCalculoEnum? TipoCalculo { get; set; }
+        public decimal Aliquota { get; set; }
+        public decimal BaseCalculo { get; set; }
+        public decimal ValorTotal { get; set; }
+    }
+}

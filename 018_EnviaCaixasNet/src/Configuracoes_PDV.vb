@@ -1,0 +1,5 @@
+Module Configuracoes_PDV
+
+
+
+End Module

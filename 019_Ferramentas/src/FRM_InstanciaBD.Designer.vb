@@ -1,0 +1,413 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FRM_InstanciaBD
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Descartar substituições de formulário para limpar a lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblInput As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtNomeBD As Controles.TextoNumerico
+    Friend WithEvents txtSenhaBD As Controles.TextoNumerico
+    Friend WithEvents txtUsuarioBD As Controles.TextoNumerico
+    'Exigido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'OBSERVAÇÃO: o procedimento a seguir é exigido pelo Windows Form Designer
+    'Pode ser modificado usando o Windows Form Designer.  
+    'Não o modifique usando o editor de códigos.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_InstanciaBD))
+        Me.txtNomeBD = New Controles.TextoNumerico()
+        Me.PanelControl2 = New DevExpress.XtraEditors.PanelControl()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.txtSenhaBD = New Controles.TextoNumerico()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txtUsuarioBD = New Controles.TextoNumerico()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.lblInput = New System.Windows.Forms.Label()
+        Me.lblRodaPe = New System.Windows.Forms.Label()
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.barMenu = New DevExpress.XtraBars.Bar()
+        Me.cboMenuOperacoes = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuContinuar = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuLimpa = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnFim = New DevExpress.XtraBars.BarButtonItem()
+        Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl2.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'txtNomeBD
+        '
+        Me.txtNomeBD.AutoCompletar = Controles.TextoNumerico.SimNao.Sim
+        Me.txtNomeBD.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtNomeBD.EnterTab = Controles.TextoNumerico.SimNao.Nao
+        Me.txtNomeBD.Foco = Controles.TextoNumerico.TipoGotFocus.Normal
+        Me.txtNomeBD.Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtNomeBD.ForeColor = System.Drawing.Color.Navy
+        Me.txtNomeBD.Formatacao = Controles.TextoNumerico.TipoFormatacao.Normal
+        Me.txtNomeBD.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Escolhida
+        Me.txtNomeBD.Location = New System.Drawing.Point(168, 63)
+        Me.txtNomeBD.MaxLength = 50
+        Me.txtNomeBD.Name = "txtNomeBD"
+        Me.txtNomeBD.Size = New System.Drawing.Size(264, 35)
+        Me.txtNomeBD.TabIndex = 0
+        '
+        'PanelControl2
+        '
+        Me.PanelControl2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.PanelControl2.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.PanelControl2.Appearance.Options.UseBackColor = True
+        Me.PanelControl2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.PanelControl2.Controls.Add(Me.GroupBox1)
+        Me.PanelControl2.Location = New System.Drawing.Point(9, 40)
+        Me.PanelControl2.Name = "PanelControl2"
+        Me.PanelControl2.Size = New System.Drawing.Size(490, 241)
+        Me.PanelControl2.TabIndex = 0
+        Me.PanelControl2.TabStop = True
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.GroupBox1.Controls.Add(Me.Label3)
+        Me.GroupBox1.Controls.Add(Me.txtSenhaBD)
+        Me.GroupBox1.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.txtUsuarioBD)
+        Me.GroupBox1.Controls.Add(Me.PictureBox1)
+        Me.GroupBox1.Controls.Add(Me.Label2)
+        Me.GroupBox1.Controls.Add(Me.lblInput)
+        Me.GroupBox1.Controls.Add(Me.txtNomeBD)
+        Me.GroupBox1.Location = New System.Drawing.Point(11, 5)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(469, 227)
+        Me.GroupBox1.TabIndex = 0
+        Me.GroupBox1.TabStop = False
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.Navy
+        Me.Label3.Location = New System.Drawing.Point(26, 172)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(64, 22)
+        Me.Label3.TabIndex = 440
+        Me.Label3.Text = "Senha"
+        '
+        'txtSenhaBD
+        '
+        Me.txtSenhaBD.AutoCompletar = Controles.TextoNumerico.SimNao.Sim
+        Me.txtSenhaBD.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtSenhaBD.EnterTab = Controles.TextoNumerico.SimNao.Nao
+        Me.txtSenhaBD.Foco = Controles.TextoNumerico.TipoGotFocus.Normal
+        Me.txtSenhaBD.Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtSenhaBD.ForeColor = System.Drawing.Color.Navy
+        Me.txtSenhaBD.Formatacao = Controles.TextoNumerico.TipoFormatacao.Normal
+        Me.txtSenhaBD.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Escolhida
+        Me.txtSenhaBD.Location = New System.Drawing.Point(168, 167)
+        Me.txtSenhaBD.MaxLength = 50
+        Me.txtSenhaBD.Name = "txtSenhaBD"
+        Me.txtSenhaBD.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.txtSenhaBD.Size = New System.Drawing.Size(264, 35)
+        Me.txtSenhaBD.TabIndex = 2
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.Navy
+        Me.Label1.Location = New System.Drawing.Point(26, 120)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(74, 22)
+        Me.Label1.TabIndex = 438
+        Me.Label1.Text = "Usuário"
+        '
+        'txtUsuarioBD
+        '
+        Me.txtUsuarioBD.AutoCompletar = Controles.TextoNumerico.SimNao.Sim
+        Me.txtUsuarioBD.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtUsuarioBD.EnterTab = Controles.TextoNumerico.SimNao.Nao
+        Me.txtUsuarioBD.Foco = Controles.TextoNumerico.TipoGotFocus.Normal
+        Me.txtUsuarioBD.Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtUsuarioBD.ForeColor = System.Drawing.Color.Navy
+        Me.txtUsuarioBD.Formatacao = Controles.TextoNumerico.TipoFormatacao.Normal
+        Me.txtUsuarioBD.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Escolhida
+        Me.txtUsuarioBD.Location = New System.Drawing.Point(168, 115)
+        Me.txtUsuarioBD.MaxLength = 50
+        Me.txtUsuarioBD.Name = "txtUsuarioBD"
+        Me.txtUsuarioBD.Size = New System.Drawing.Size(264, 35)
+        Me.txtUsuarioBD.TabIndex = 1
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(18, 16)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(8, 20)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
+        Me.PictureBox1.TabIndex = 436
+        Me.PictureBox1.TabStop = False
+        '
+        'Label2
+        '
+        Me.Label2.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.Navy
+        Me.Label2.Location = New System.Drawing.Point(26, 56)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(134, 48)
+        Me.Label2.TabIndex = 434
+        Me.Label2.Text = "Nome da Instância SQL"
+        '
+        'lblInput
+        '
+        Me.lblInput.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblInput.ForeColor = System.Drawing.Color.Navy
+        Me.lblInput.Location = New System.Drawing.Point(26, 16)
+        Me.lblInput.Name = "lblInput"
+        Me.lblInput.Size = New System.Drawing.Size(228, 20)
+        Me.lblInput.TabIndex = 435
+        Me.lblInput.Text = "Digite os dados para conexão"
+        Me.lblInput.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblRodaPe
+        '
+        Me.lblRodaPe.AutoSize = True
+        Me.lblRodaPe.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.lblRodaPe.ForeColor = System.Drawing.Color.Navy
+        Me.lblRodaPe.Location = New System.Drawing.Point(-2, 287)
+        Me.lblRodaPe.Name = "lblRodaPe"
+        Me.lblRodaPe.Size = New System.Drawing.Size(135, 14)
+        Me.lblRodaPe.TabIndex = 443
+        Me.lblRodaPe.Text = "F2 - Continua  |  F8 - Limpa"
+        '
+        'dlfMenu
+        '
+        Me.dlfMenu.LookAndFeel.SkinName = "TaldaviaMisterChefSkindefault"
+        '
+        'bmrMenu
+        '
+        Me.bmrMenu.AllowShowToolbarsPopup = False
+        Me.bmrMenu.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.barMenu})
+        Me.bmrMenu.DockControls.Add(Me.barDockControlTop)
+        Me.bmrMenu.DockControls.Add(Me.barDockControlBottom)
+        Me.bmrMenu.DockControls.Add(Me.barDockControlLeft)
+        Me.bmrMenu.DockControls.Add(Me.barDockControlRight)
+        Me.bmrMenu.Form = Me
+        Me.bmrMenu.Images = Me.imlMenu
+        Me.bmrMenu.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.cboMenuOperacoes, Me.btnFim, Me.btnMenuContinuar, Me.btnMenuLimpa})
+        Me.bmrMenu.LargeImages = Me.imlMenu
+        Me.bmrMenu.MaxItemId = 24
+        '
+        'barMenu
+        '
+        Me.barMenu.BarAppearance.Normal.BackColor = System.Drawing.Color.Black
+        Me.barMenu.BarAppearance.Normal.BackColor2 = System.Drawing.Color.Black
+        Me.barMenu.BarAppearance.Normal.BorderColor = System.Drawing.Color.Black
+        Me.barMenu.BarAppearance.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.barMenu.BarAppearance.Normal.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.barMenu.BarAppearance.Normal.Options.UseBackColor = True
+        Me.barMenu.BarAppearance.Normal.Options.UseBorderColor = True
+        Me.barMenu.BarAppearance.Normal.Options.UseForeColor = True
+        Me.barMenu.BarItemHorzIndent = 8
+        Me.barMenu.BarItemVertIndent = 1
+        Me.barMenu.BarName = "Tools"
+        Me.barMenu.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Top
+        Me.barMenu.DockCol = 0
+        Me.barMenu.DockRow = 0
+        Me.barMenu.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.barMenu.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.cboMenuOperacoes), New DevExpress.XtraBars.LinkPersistInfo(Me.btnFim)})
+        Me.barMenu.OptionsBar.AllowQuickCustomization = False
+        Me.barMenu.OptionsBar.DrawDragBorder = False
+        Me.barMenu.OptionsBar.MultiLine = True
+        Me.barMenu.OptionsBar.UseWholeRow = True
+        Me.barMenu.Text = "Tools"
+        '
+        'cboMenuOperacoes
+        '
+        Me.cboMenuOperacoes.Caption = "&Operações"
+        Me.cboMenuOperacoes.Id = 0
+        Me.cboMenuOperacoes.ImageIndex = 1
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.BackColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.BorderColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.ForeColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.BackColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.BorderColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Normal.BorderColor = System.Drawing.Color.Lime
+        Me.cboMenuOperacoes.ItemAppearance.Normal.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.BackColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.BorderColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.BackColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.BorderColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.BackColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.BorderColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.BorderColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.BackColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.BorderColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.LargeImageIndex = 0
+        Me.cboMenuOperacoes.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuContinuar), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuLimpa)})
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.BackColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.BorderColor = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(198, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.Options.UseForeColor = True
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.BackColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.BackColor2 = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.BorderColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.Options.UseForeColor = True
+        Me.cboMenuOperacoes.Name = "cboMenuOperacoes"
+        Me.cboMenuOperacoes.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionInMenu
+        '
+        'btnMenuContinuar
+        '
+        Me.btnMenuContinuar.Caption = "&Continuar"
+        Me.btnMenuContinuar.Id = 22
+        Me.btnMenuContinuar.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F2)
+        Me.btnMenuContinuar.Name = "btnMenuContinuar"
+        '
+        'btnMenuLimpa
+        '
+        Me.btnMenuLimpa.Caption = "Limpa"
+        Me.btnMenuLimpa.Id = 23
+        Me.btnMenuLimpa.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F8)
+        Me.btnMenuLimpa.Name = "btnMenuLimpa"
+        '
+        'btnFim
+        '
+        Me.btnFim.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.btnFim.Caption = "&Fim"
+        Me.btnFim.Id = 21
+        Me.btnFim.ImageIndex = 0
+        Me.btnFim.Name = "btnFim"
+        Me.btnFim.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionInMenu
+        '
+        'barDockControlTop
+        '
+        Me.barDockControlTop.CausesValidation = False
+        Me.barDockControlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.barDockControlTop.Location = New System.Drawing.Point(0, 0)
+        Me.barDockControlTop.Size = New System.Drawing.Size(506, 37)
+        '
+        'barDockControlBottom
+        '
+        Me.barDockControlBottom.CausesValidation = False
+        Me.barDockControlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.barDockControlBottom.Location = New System.Drawing.Point(0, 303)
+        Me.barDockControlBottom.Size = New System.Drawing.Size(506, 0)
+        '
+        'barDockControlLeft
+        '
+        Me.barDockControlLeft.CausesValidation = False
+        Me.barDockControlLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.barDockControlLeft.Location = New System.Drawing.Point(0, 37)
+        Me.barDockControlLeft.Size = New System.Drawing.Size(0, 266)
+        '
+        'barDockControlRight
+        '
+        Me.barDockControlRight.CausesValidation = False
+        Me.barDockControlRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.barDockControlRight.Location = New System.Drawing.Point(506, 37)
+        Me.barDockControlRight.Size = New System.Drawing.Size(0, 266)
+        '
+        'imlMenu
+        '
+        Me.imlMenu.ImageStream = CType(resources.GetObject("imlMenu.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imlMenu.TransparentColor = System.Drawing.Color.Transparent
+        Me.imlMenu.Images.SetKeyName(0, "PbMenuFim.DisabledImage.gif")
+        Me.imlMenu.Images.SetKeyName(1, "PowerButtonOperacoes.Image.gif")
+        '
+        'FRM_InstanciaBD
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(198, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(506, 303)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.lblRodaPe)
+        Me.Controls.Add(Me.PanelControl2)
+        Me.Controls.Add(Me.barDockControlLeft)
+        Me.Controls.Add(Me.barDockControlRight)
+        Me.Controls.Add(Me.barDockControlBottom)
+        Me.Controls.Add(Me.barDockControlTop)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FRM_InstanciaBD"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = ":: Informações de Origem ::"
+        CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl2.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents lblRodaPe As System.Windows.Forms.Label
+    Friend WithEvents dlfMenu As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager
+    Friend WithEvents barMenu As DevExpress.XtraBars.Bar
+    Friend WithEvents cboMenuOperacoes As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnFim As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents imlMenu As System.Windows.Forms.ImageList
+    Friend WithEvents btnMenuContinuar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuLimpa As DevExpress.XtraBars.BarButtonItem
+
+End Class

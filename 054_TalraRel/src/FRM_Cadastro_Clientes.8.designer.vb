@@ -1,0 +1,4 @@
+Partial Class FRM_Cadastro_Clientes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

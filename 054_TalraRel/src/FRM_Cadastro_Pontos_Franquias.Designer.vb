@@ -1,0 +1,817 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FRM_Cadastro_Pontos_Franquias
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Cadastro_Pontos_Franquias))
+        Me.panelDataGrid = New System.Windows.Forms.Panel
+        Me.GBoxLoja = New System.Windows.Forms.GroupBox
+        Me.txtQtdePontos = New Controles.TextoNumerico
+        Me.txtCodigoMotivo = New System.Windows.Forms.Label
+        Me.lblQtdePontos = New System.Windows.Forms.Label
+        Me.txtOperador = New System.Windows.Forms.Label
+        Me.lblOperador = New System.Windows.Forms.Label
+        Me.lblCodigoMotivo = New System.Windows.Forms.Label
+        Me.txtNomeMotivo = New Controles.TextoNumerico
+        Me.lblNomeMotivo = New System.Windows.Forms.Label
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox
+        Me.btRestaurar = New Stimulsoft.Controls.StiButton
+        Me.cBoxPesquisa = New Stimulsoft.Controls.StiComboBox
+        Me.btFiltrar = New Stimulsoft.Controls.StiButton
+        Me.txtBuscaRapida = New Controles.TextoNumerico
+        Me.GridControl2 = New DevExpress.XtraGrid.GridControl
+        Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.Col_Codigo = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.Col_Motivo = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.Col_Pontos = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.RepositoryItemImageComboBox1 = New DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+        Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.barMenu = New DevExpress.XtraBars.Bar
+        Me.cboMenuOperacoes = New DevExpress.XtraBars.BarSubItem
+        Me.btnMenuNovo = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuCancelar = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuGravar = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuExcluir = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuFocoPesquisa = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuApagarTodosSubgrupos = New DevExpress.XtraBars.BarButtonItem
+        Me.btnAnterior = New DevExpress.XtraBars.BarButtonItem
+        Me.btnProximo = New DevExpress.XtraBars.BarButtonItem
+        Me.btnFim = New DevExpress.XtraBars.BarButtonItem
+        Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl
+        Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl
+        Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl
+        Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.lblCtrlRodaPe = New DevExpress.XtraEditors.LabelControl
+        Me.panelDataGrid.SuspendLayout()
+        Me.GBoxLoja.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageComboBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'panelDataGrid
+        '
+        Me.panelDataGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.panelDataGrid.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.panelDataGrid.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.panelDataGrid.Controls.Add(Me.GBoxLoja)
+        Me.panelDataGrid.Controls.Add(Me.GroupBox2)
+        Me.panelDataGrid.Controls.Add(Me.GridControl2)
+        Me.panelDataGrid.Location = New System.Drawing.Point(10, 42)
+        Me.panelDataGrid.Name = "panelDataGrid"
+        Me.panelDataGrid.Size = New System.Drawing.Size(542, 394)
+        Me.panelDataGrid.TabIndex = 0
+        '
+        'GBoxLoja
+        '
+        Me.GBoxLoja.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GBoxLoja.Controls.Add(Me.txtQtdePontos)
+        Me.GBoxLoja.Controls.Add(Me.txtCodigoMotivo)
+        Me.GBoxLoja.Controls.Add(Me.lblQtdePontos)
+        Me.GBoxLoja.Controls.Add(Me.txtOperador)
+        Me.GBoxLoja.Controls.Add(Me.lblOperador)
+        Me.GBoxLoja.Controls.Add(Me.lblCodigoMotivo)
+        Me.GBoxLoja.Controls.Add(Me.txtNomeMotivo)
+        Me.GBoxLoja.Controls.Add(Me.lblNomeMotivo)
+        Me.GBoxLoja.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.GBoxLoja.Location = New System.Drawing.Point(10, 8)
+        Me.GBoxLoja.Name = "GBoxLoja"
+        Me.GBoxLoja.Size = New System.Drawing.Size(520, 96)
+        Me.GBoxLoja.TabIndex = 3
+        Me.GBoxLoja.TabStop = False
+        Me.GBoxLoja.Text = " Cadastro"
+        '
+        'txtQtdePontos
+        '
+        Me.txtQtdePontos.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtQtdePontos.BackColor = System.Drawing.Color.White
+        Me.txtQtdePontos.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.BrancoAzulirio
+        Me.txtQtdePontos.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtQtdePontos.Foco = Controles.TextoNumerico.TipoGotFocus.ComFoco
+        Me.txtQtdePontos.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtQtdePontos.ForeColor = System.Drawing.Color.Navy
+        Me.txtQtdePontos.Formatacao = Controles.TextoNumerico.TipoFormatacao.Inteiro
+        Me.txtQtdePontos.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.NaoArial
+        Me.txtQtdePontos.Location = New System.Drawing.Point(296, 64)
+        Me.txtQtdePontos.MaxLength = 100
+        Me.txtQtdePontos.MostrarMensagem = True
+        Me.txtQtdePontos.Name = "txtQtdePontos"
+        Me.txtQtdePontos.Size = New System.Drawing.Size(112, 20)
+        Me.txtQtdePontos.TabIndex = 1
+        Me.txtQtdePontos.Tag = "OBRIGATORIO"
+        Me.txtQtdePontos.Text = "10"
+        '
+        'txtCodigoMotivo
+        '
+        Me.txtCodigoMotivo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCodigoMotivo.ForeColor = System.Drawing.Color.Navy
+        Me.txtCodigoMotivo.Location = New System.Drawing.Point(56, 22)
+        Me.txtCodigoMotivo.Name = "txtCodigoMotivo"
+        Me.txtCodigoMotivo.Size = New System.Drawing.Size(120, 12)
+        Me.txtCodigoMotivo.TabIndex = 221
+        Me.txtCodigoMotivo.Text = "123"
+        Me.txtCodigoMotivo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblQtdePontos
+        '
+        Me.lblQtdePontos.BackColor = System.Drawing.Color.Transparent
+        Me.lblQtdePontos.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblQtdePontos.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblQtdePontos.Location = New System.Drawing.Point(296, 48)
+        Me.lblQtdePontos.Name = "lblQtdePontos"
+        Me.lblQtdePontos.Size = New System.Drawing.Size(96, 12)
+        Me.lblQtdePontos.TabIndex = 228
+        Me.lblQtdePontos.Text = "Pontos"
+        Me.lblQtdePontos.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'txtOperador
+        '
+        Me.txtOperador.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtOperador.ForeColor = System.Drawing.Color.Navy
+        Me.txtOperador.Location = New System.Drawing.Point(352, 22)
+        Me.txtOperador.Name = "txtOperador"
+        Me.txtOperador.Size = New System.Drawing.Size(128, 12)
+        Me.txtOperador.TabIndex = 215
+        Me.txtOperador.Text = "CARLOS PEREIRA"
+        Me.txtOperador.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblOperador
+        '
+        Me.lblOperador.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblOperador.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblOperador.Location = New System.Drawing.Point(296, 22)
+        Me.lblOperador.Name = "lblOperador"
+        Me.lblOperador.Size = New System.Drawing.Size(104, 14)
+        Me.lblOperador.TabIndex = 213
+        Me.lblOperador.Text = "Operador:"
+        Me.lblOperador.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblCodigoMotivo
+        '
+        Me.lblCodigoMotivo.BackColor = System.Drawing.Color.Transparent
+        Me.lblCodigoMotivo.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblCodigoMotivo.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblCodigoMotivo.Location = New System.Drawing.Point(16, 22)
+        Me.lblCodigoMotivo.Name = "lblCodigoMotivo"
+        Me.lblCodigoMotivo.Size = New System.Drawing.Size(48, 14)
+        Me.lblCodigoMotivo.TabIndex = 220
+        Me.lblCodigoMotivo.Text = "Código:"
+        Me.lblCodigoMotivo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'txtNomeMotivo
+        '
+        Me.txtNomeMotivo.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtNomeMotivo.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.BrancoAzulirio
+        Me.txtNomeMotivo.EnterTab = Controles.TextoNumerico.SimNao.Nao
+        Me.txtNomeMotivo.Foco = Controles.TextoNumerico.TipoGotFocus.SemFoco
+        Me.txtNomeMotivo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtNomeMotivo.ForeColor = System.Drawing.Color.Navy
+        Me.txtNomeMotivo.Formatacao = Controles.TextoNumerico.TipoFormatacao.Padrao
+        Me.txtNomeMotivo.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.NaoArial
+        Me.txtNomeMotivo.Location = New System.Drawing.Point(16, 64)
+        Me.txtNomeMotivo.MaxLength = 100
+        Me.txtNomeMotivo.MostrarMensagem = True
+        Me.txtNomeMotivo.Name = "txtNomeMotivo"
+        Me.txtNomeMotivo.Size = New System.Drawing.Size(224, 20)
+        Me.txtNomeMotivo.TabIndex = 0
+        Me.txtNomeMotivo.Tag = "OBRIGATORIO"
+        Me.txtNomeMotivo.Text = "INVESTIMENTO EM PUBLICIDADE"
+        '
+        'lblNomeMotivo
+        '
+        Me.lblNomeMotivo.BackColor = System.Drawing.Color.Transparent
+        Me.lblNomeMotivo.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblNomeMotivo.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblNomeMotivo.Location = New System.Drawing.Point(16, 48)
+        Me.lblNomeMotivo.Name = "lblNomeMotivo"
+        Me.lblNomeMotivo.Size = New System.Drawing.Size(88, 14)
+        Me.lblNomeMotivo.TabIndex = 156
+        Me.lblNomeMotivo.Text = "Classificação"
+        Me.lblNomeMotivo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.btRestaurar)
+        Me.GroupBox2.Controls.Add(Me.cBoxPesquisa)
+        Me.GroupBox2.Controls.Add(Me.btFiltrar)
+        Me.GroupBox2.Controls.Add(Me.txtBuscaRapida)
+        Me.GroupBox2.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.GroupBox2.Location = New System.Drawing.Point(11, 112)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(517, 48)
+        Me.GroupBox2.TabIndex = 1
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = " Busca"
+        '
+        'btRestaurar
+        '
+        Me.btRestaurar.BackColor = System.Drawing.Color.Transparent
+        Me.btRestaurar.Image = Nothing
+        Me.btRestaurar.Location = New System.Drawing.Point(456, 16)
+        Me.btRestaurar.Name = "btRestaurar"
+        Me.btRestaurar.Size = New System.Drawing.Size(48, 22)
+        Me.btRestaurar.TabIndex = 3
+        Me.btRestaurar.Text = "Todos"
+        Me.btRestaurar.UseVisualStyleBackColor = False
+        '
+        'cBoxPesquisa
+        '
+        Me.cBoxPesquisa.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cBoxPesquisa.ForeColor = System.Drawing.Color.Navy
+        Me.cBoxPesquisa.Items.AddRange(New Object() {"Código", "Motivo", "Pontos"})
+        Me.cBoxPesquisa.Location = New System.Drawing.Point(224, 17)
+        Me.cBoxPesquisa.Name = "cBoxPesquisa"
+        Me.cBoxPesquisa.Size = New System.Drawing.Size(152, 22)
+        Me.cBoxPesquisa.TabIndex = 1
+        '
+        'btFiltrar
+        '
+        Me.btFiltrar.BackColor = System.Drawing.Color.Transparent
+        Me.btFiltrar.Image = Nothing
+        Me.btFiltrar.Location = New System.Drawing.Point(400, 16)
+        Me.btFiltrar.Name = "btFiltrar"
+        Me.btFiltrar.Size = New System.Drawing.Size(48, 22)
+        Me.btFiltrar.TabIndex = 2
+        Me.btFiltrar.Text = "Filtrar"
+        Me.btFiltrar.UseVisualStyleBackColor = False
+        '
+        'txtBuscaRapida
+        '
+        Me.txtBuscaRapida.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtBuscaRapida.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.BrancoAzulirio
+        Me.txtBuscaRapida.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtBuscaRapida.Foco = Controles.TextoNumerico.TipoGotFocus.SemFoco
+        Me.txtBuscaRapida.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtBuscaRapida.ForeColor = System.Drawing.Color.Navy
+        Me.txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.Padrao
+        Me.txtBuscaRapida.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.NaoArial
+        Me.txtBuscaRapida.Location = New System.Drawing.Point(16, 17)
+        Me.txtBuscaRapida.MaxLength = 100
+        Me.txtBuscaRapida.MostrarMensagem = True
+        Me.txtBuscaRapida.Name = "txtBuscaRapida"
+        Me.txtBuscaRapida.Size = New System.Drawing.Size(176, 21)
+        Me.txtBuscaRapida.TabIndex = 0
+        '
+        'GridControl2
+        '
+        Me.GridControl2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControl2.Location = New System.Drawing.Point(10, 168)
+        Me.GridControl2.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControl2.MainView = Me.GridView2
+        Me.GridControl2.Name = "GridControl2"
+        Me.GridControl2.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageComboBox1})
+        Me.GridControl2.Size = New System.Drawing.Size(520, 216)
+        Me.GridControl2.TabIndex = 2
+        Me.GridControl2.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView2, Me.GridView3})
+        '
+        'GridView2
+        '
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(154, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView2.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(59, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(156, Byte), Integer))
+        Me.GridView2.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView2.Appearance.FocusedCell.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView2.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView2.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.GroupPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupRow.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupRow.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView2.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView2.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(88, Byte), Integer), CType(CType(129, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView2.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView2.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.Row.Options.UseBackColor = True
+        Me.GridView2.Appearance.Row.Options.UseForeColor = True
+        Me.GridView2.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(69, Byte), Integer), CType(CType(126, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.GridView2.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView2.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView2.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.Col_Codigo, Me.Col_Motivo, Me.Col_Pontos})
+        Me.GridView2.CustomizationFormBounds = New System.Drawing.Rectangle(806, 491, 208, 154)
+        Me.GridView2.GridControl = Me.GridControl2
+        Me.GridView2.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.Hidden
+        Me.GridView2.GroupPanelText = "Clique no cabeçalho da coluna, arraste e solte aqui pra agrupar."
+        Me.GridView2.GroupRowHeight = 0
+        Me.GridView2.Name = "GridView2"
+        Me.GridView2.OptionsBehavior.AllowIncrementalSearch = True
+        Me.GridView2.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView2.OptionsNavigation.UseTabKey = False
+        Me.GridView2.OptionsPrint.PrintDetails = True
+        Me.GridView2.OptionsPrint.PrintFilterInfo = True
+        Me.GridView2.OptionsPrint.PrintPreview = True
+        Me.GridView2.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView2.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView2.OptionsView.ShowFooter = True
+        Me.GridView2.OptionsView.ShowGroupPanel = False
+        Me.GridView2.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView2.OptionsView.ShowIndicator = False
+        Me.GridView2.PaintStyleName = "MixedXP"
+        Me.GridView2.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.Col_Codigo, DevExpress.Data.ColumnSortOrder.Ascending)})
+        '
+        'Col_Codigo
+        '
+        Me.Col_Codigo.AppearanceCell.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Col_Codigo.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.Col_Codigo.AppearanceCell.Options.UseFont = True
+        Me.Col_Codigo.AppearanceCell.Options.UseForeColor = True
+        Me.Col_Codigo.AppearanceCell.Options.UseTextOptions = True
+        Me.Col_Codigo.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_Codigo.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Col_Codigo.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.Col_Codigo.AppearanceHeader.Options.UseFont = True
+        Me.Col_Codigo.AppearanceHeader.Options.UseForeColor = True
+        Me.Col_Codigo.AppearanceHeader.Options.UseTextOptions = True
+        Me.Col_Codigo.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_Codigo.Caption = "Código"
+        Me.Col_Codigo.FieldName = "Código Motivo"
+        Me.Col_Codigo.Name = "Col_Codigo"
+        Me.Col_Codigo.OptionsColumn.AllowEdit = False
+        Me.Col_Codigo.OptionsColumn.AllowFocus = False
+        Me.Col_Codigo.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Col_Codigo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Col_Codigo.OptionsColumn.ReadOnly = True
+        Me.Col_Codigo.OptionsFilter.AllowAutoFilter = False
+        Me.Col_Codigo.OptionsFilter.AllowFilter = False
+        Me.Col_Codigo.Visible = True
+        Me.Col_Codigo.VisibleIndex = 0
+        Me.Col_Codigo.Width = 115
+        '
+        'Col_Motivo
+        '
+        Me.Col_Motivo.AppearanceCell.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Col_Motivo.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.Col_Motivo.AppearanceCell.Options.UseFont = True
+        Me.Col_Motivo.AppearanceCell.Options.UseForeColor = True
+        Me.Col_Motivo.AppearanceCell.Options.UseTextOptions = True
+        Me.Col_Motivo.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_Motivo.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Col_Motivo.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.Col_Motivo.AppearanceHeader.Options.UseFont = True
+        Me.Col_Motivo.AppearanceHeader.Options.UseForeColor = True
+        Me.Col_Motivo.AppearanceHeader.Options.UseTextOptions = True
+        Me.Col_Motivo.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_Motivo.Caption = "Classificação"
+        Me.Col_Motivo.FieldName = "Nome Motivo"
+        Me.Col_Motivo.Name = "Col_Motivo"
+        Me.Col_Motivo.OptionsColumn.AllowEdit = False
+        Me.Col_Motivo.OptionsColumn.AllowFocus = False
+        Me.Col_Motivo.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Col_Motivo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Col_Motivo.OptionsColumn.ReadOnly = True
+        Me.Col_Motivo.OptionsFilter.AllowAutoFilter = False
+        Me.Col_Motivo.OptionsFilter.AllowFilter = False
+        Me.Col_Motivo.Visible = True
+        Me.Col_Motivo.VisibleIndex = 1
+        Me.Col_Motivo.Width = 277
+        '
+        'Col_Pontos
+        '
+        Me.Col_Pontos.AppearanceCell.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Col_Pontos.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.Col_Pontos.AppearanceCell.Options.UseFont = True
+        Me.Col_Pontos.AppearanceCell.Options.UseForeColor = True
+        Me.Col_Pontos.AppearanceCell.Options.UseTextOptions = True
+        Me.Col_Pontos.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.Col_Pontos.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Col_Pontos.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.Col_Pontos.AppearanceHeader.Options.UseFont = True
+        Me.Col_Pontos.AppearanceHeader.Options.UseForeColor = True
+        Me.Col_Pontos.AppearanceHeader.Options.UseTextOptions = True
+        Me.Col_Pontos.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.Col_Pontos.Caption = "Pontos"
+        Me.Col_Pontos.FieldName = "Quantidade Ponto"
+        Me.Col_Pontos.Name = "Col_Pontos"
+        Me.Col_Pontos.OptionsColumn.AllowEdit = False
+        Me.Col_Pontos.OptionsColumn.AllowFocus = False
+        Me.Col_Pontos.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Col_Pontos.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Col_Pontos.OptionsColumn.ReadOnly = True
+        Me.Col_Pontos.OptionsFilter.AllowAutoFilter = False
+        Me.Col_Pontos.OptionsFilter.AllowFilter = False
+        Me.Col_Pontos.Visible = True
+        Me.Col_Pontos.VisibleIndex = 2
+        Me.Col_Pontos.Width = 126
+        '
+        'RepositoryItemImageComboBox1
+        '
+        Me.RepositoryItemImageComboBox1.AutoHeight = False
+        Me.RepositoryItemImageComboBox1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageComboBox1.Items.AddRange(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() {New DevExpress.XtraEditors.Controls.ImageComboBoxItem("", True, 1)})
+        Me.RepositoryItemImageComboBox1.Name = "RepositoryItemImageComboBox1"
+        '
+        'GridView3
+        '
+        Me.GridView3.GridControl = Me.GridControl2
+        Me.GridView3.Name = "GridView3"
+        '
+        'imlMenu
+        '
+        Me.imlMenu.ImageStream = CType(resources.GetObject("imlMenu.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imlMenu.TransparentColor = System.Drawing.Color.Transparent
+        Me.imlMenu.Images.SetKeyName(0, "PbMenuFim.DisabledImage.gif")
+        Me.imlMenu.Images.SetKeyName(1, "PowerButtonProximo.Image.gif")
+        Me.imlMenu.Images.SetKeyName(2, "PwBtSQL.Image.png")
+        Me.imlMenu.Images.SetKeyName(3, "PowerButtonAnterior.Image.gif")
+        '
+        'bmrMenu
+        '
+        Me.bmrMenu.AllowShowToolbarsPopup = False
+        Me.bmrMenu.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.barMenu})
+        Me.bmrMenu.DockControls.Add(Me.barDockControlTop)
+        Me.bmrMenu.DockControls.Add(Me.barDockControlBottom)
+        Me.bmrMenu.DockControls.Add(Me.barDockControlLeft)
+        Me.bmrMenu.DockControls.Add(Me.barDockControlRight)
+        Me.bmrMenu.Form = Me
+        Me.bmrMenu.Images = Me.imlMenu
+        Me.bmrMenu.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.cboMenuOperacoes, Me.btnFim, Me.btnMenuNovo, Me.btnAnterior, Me.btnProximo, Me.btnMenuCancelar, Me.btnMenuGravar, Me.btnMenuExcluir, Me.btnMenuFocoPesquisa, Me.btnMenuApagarTodosSubgrupos})
+        Me.bmrMenu.LargeImages = Me.imlMenu
+        Me.bmrMenu.MaxItemId = 31
+        '
+        'barMenu
+        '
+        Me.barMenu.BarAppearance.Normal.BackColor = System.Drawing.Color.Black
+        Me.barMenu.BarAppearance.Normal.BackColor2 = System.Drawing.Color.Black
+        Me.barMenu.BarAppearance.Normal.BorderColor = System.Drawing.Color.Black
+        Me.barMenu.BarAppearance.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.barMenu.BarAppearance.Normal.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.barMenu.BarAppearance.Normal.Options.UseBackColor = True
+        Me.barMenu.BarAppearance.Normal.Options.UseBorderColor = True
+        Me.barMenu.BarAppearance.Normal.Options.UseForeColor = True
+        Me.barMenu.BarItemHorzIndent = 8
+        Me.barMenu.BarItemVertIndent = 1
+        Me.barMenu.BarName = "Tools"
+        Me.barMenu.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Top
+        Me.barMenu.DockCol = 0
+        Me.barMenu.DockRow = 0
+        Me.barMenu.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.barMenu.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.cboMenuOperacoes), New DevExpress.XtraBars.LinkPersistInfo(Me.btnAnterior), New DevExpress.XtraBars.LinkPersistInfo(Me.btnProximo), New DevExpress.XtraBars.LinkPersistInfo(Me.btnFim)})
+        Me.barMenu.OptionsBar.AllowQuickCustomization = False
+        Me.barMenu.OptionsBar.DrawDragBorder = False
+        Me.barMenu.OptionsBar.MultiLine = True
+        Me.barMenu.OptionsBar.UseWholeRow = True
+        Me.barMenu.Text = "Tools"
+        '
+        'cboMenuOperacoes
+        '
+        Me.cboMenuOperacoes.Caption = "&Operações"
+        Me.cboMenuOperacoes.Id = 0
+        Me.cboMenuOperacoes.ImageIndex = 2
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.BackColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.BorderColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.ForeColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.BackColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.BorderColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Normal.BorderColor = System.Drawing.Color.Lime
+        Me.cboMenuOperacoes.ItemAppearance.Normal.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.BackColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.BorderColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.BackColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.BorderColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.BackColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.BorderColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.BorderColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.BackColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.BorderColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.LargeImageIndex = 0
+        Me.cboMenuOperacoes.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuNovo), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuCancelar), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuGravar), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExcluir), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuFocoPesquisa), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuApagarTodosSubgrupos)})
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.BackColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.BorderColor = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(198, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.Options.UseForeColor = True
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.BackColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.BackColor2 = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.BorderColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.Options.UseForeColor = True
+        Me.cboMenuOperacoes.Name = "cboMenuOperacoes"
+        Me.cboMenuOperacoes.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionInMenu
+        '
+        'btnMenuNovo
+        '
+        Me.btnMenuNovo.Caption = "Inserir Nova Ficha"
+        Me.btnMenuNovo.Id = 22
+        Me.btnMenuNovo.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F3)
+        Me.btnMenuNovo.Name = "btnMenuNovo"
+        '
+        'btnMenuCancelar
+        '
+        Me.btnMenuCancelar.Caption = "Cancelar Operação"
+        Me.btnMenuCancelar.Enabled = False
+        Me.btnMenuCancelar.Id = 26
+        Me.btnMenuCancelar.Name = "btnMenuCancelar"
+        '
+        'btnMenuGravar
+        '
+        Me.btnMenuGravar.Caption = "Gravar Dados na Ficha"
+        Me.btnMenuGravar.Id = 27
+        Me.btnMenuGravar.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F5)
+        Me.btnMenuGravar.Name = "btnMenuGravar"
+        '
+        'btnMenuExcluir
+        '
+        Me.btnMenuExcluir.Caption = "Elimina Ficha"
+        Me.btnMenuExcluir.Id = 28
+        Me.btnMenuExcluir.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F6)
+        Me.btnMenuExcluir.Name = "btnMenuExcluir"
+        '
+        'btnMenuFocoPesquisa
+        '
+        Me.btnMenuFocoPesquisa.Caption = "Foco Busca"
+        Me.btnMenuFocoPesquisa.Id = 29
+        Me.btnMenuFocoPesquisa.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F7)
+        Me.btnMenuFocoPesquisa.Name = "btnMenuFocoPesquisa"
+        '
+        'btnMenuApagarTodosSubgrupos
+        '
+        Me.btnMenuApagarTodosSubgrupos.Caption = "Apagar Todos os Subgrupos"
+        Me.btnMenuApagarTodosSubgrupos.Id = 30
+        Me.btnMenuApagarTodosSubgrupos.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F10)
+        Me.btnMenuApagarTodosSubgrupos.Name = "btnMenuApagarTodosSubgrupos"
+        '
+        'btnAnterior
+        '
+        Me.btnAnterior.Caption = "&Anterior"
+        Me.btnAnterior.Id = 24
+        Me.btnAnterior.ImageIndex = 3
+        Me.btnAnterior.Name = "btnAnterior"
+        Me.btnAnterior.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionInMenu
+        '
+        'btnProximo
+        '
+        Me.btnProximo.Caption = "&Próximo"
+        Me.btnProximo.Id = 25
+        Me.btnProximo.ImageIndex = 1
+        Me.btnProximo.Name = "btnProximo"
+        Me.btnProximo.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionInMenu
+        '
+        'btnFim
+        '
+        Me.btnFim.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.btnFim.Caption = "&Fim"
+        Me.btnFim.Id = 21
+        Me.btnFim.ImageIndex = 0
+        Me.btnFim.Name = "btnFim"
+        Me.btnFim.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionInMenu
+        '
+        'barDockControlTop
+        '
+        Me.barDockControlTop.CausesValidation = False
+        Me.barDockControlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.barDockControlTop.Location = New System.Drawing.Point(0, 0)
+        Me.barDockControlTop.Size = New System.Drawing.Size(562, 37)
+        '
+        'barDockControlBottom
+        '
+        Me.barDockControlBottom.CausesValidation = False
+        Me.barDockControlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.barDockControlBottom.Location = New System.Drawing.Point(0, 464)
+        Me.barDockControlBottom.Size = New System.Drawing.Size(562, 0)
+        '
+        'barDockControlLeft
+        '
+        Me.barDockControlLeft.CausesValidation = False
+        Me.barDockControlLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.barDockControlLeft.Location = New System.Drawing.Point(0, 37)
+        Me.barDockControlLeft.Size = New System.Drawing.Size(0, 427)
+        '
+        'barDockControlRight
+        '
+        Me.barDockControlRight.CausesValidation = False
+        Me.barDockControlRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.barDockControlRight.Location = New System.Drawing.Point(562, 37)
+        Me.barDockControlRight.Size = New System.Drawing.Size(0, 427)
+        '
+        'dlfMenu
+        '
+        Me.dlfMenu.LookAndFeel.SkinName = "TaldaviaSelleRioSkindefault"
+        '
+        'lblCtrlRodaPe
+        '
+        Me.lblCtrlRodaPe.Appearance.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.lblCtrlRodaPe.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.lblCtrlRodaPe.Location = New System.Drawing.Point(10, 443)
+        Me.lblCtrlRodaPe.Name = "lblCtrlRodaPe"
+        Me.lblCtrlRodaPe.Size = New System.Drawing.Size(396, 14)
+        Me.lblCtrlRodaPe.TabIndex = 18
+        Me.lblCtrlRodaPe.Text = "F3 - Inserir   |   F4 - Cancelar   |   F5 - Gravar   |   F6 - Excluir   |   F7 - Fo" & _
+            "co Busca   "
+        '
+        'FRM_Cadastro_Pontos_Franquias
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(198, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(562, 464)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.lblCtrlRodaPe)
+        Me.Controls.Add(Me.panelDataGrid)
+        Me.Controls.Add(Me.barDockControlLeft)
+        Me.Controls.Add(Me.barDockControlRight)
+        Me.Controls.Add(Me.barDockControlBottom)
+        Me.Controls.Add(Me.barDockControlTop)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FRM_Cadastro_Pontos_Franquias"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = ":: Cadastro de Pontos de Franquinas ::"
+        Me.panelDataGrid.ResumeLayout(False)
+        Me.GBoxLoja.ResumeLayout(False)
+        Me.GBoxLoja.PerformLayout()
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox2.PerformLayout()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageComboBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents imlMenu As System.Windows.Forms.ImageList
+    Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager
+    Friend WithEvents barMenu As DevExpress.XtraBars.Bar
+    Friend WithEvents cboMenuOperacoes As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuNovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuCancelar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuGravar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExcluir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuFocoPesquisa As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuApagarTodosSubgrupos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAnterior As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnProximo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFim As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents dlfMenu As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents lblCtrlRodaPe As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents panelDataGrid As System.Windows.Forms.Panel
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents btRestaurar As Stimulsoft.Controls.StiButton
+    Friend WithEvents cBoxPesquisa As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents txtBuscaRapida As Controles.TextoNumerico
+    Friend WithEvents btFiltrar As Stimulsoft.Controls.StiButton
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemImageComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Col_Codigo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GBoxLoja As System.Windows.Forms.GroupBox
+    Friend WithEvents txtQtdePontos As Controles.TextoNumerico
+    Friend WithEvents txtCodigoMotivo As System.Windows.Forms.Label
+    Friend WithEvents lblQtdePontos As System.Windows.Forms.Label
+    Friend WithEvents txtOperador As System.Windows.Forms.Label
+    Friend WithEvents lblOperador As System.Windows.Forms.Label
+    Friend WithEvents lblCodigoMotivo As System.Windows.Forms.Label
+    Friend WithEvents txtNomeMotivo As Controles.TextoNumerico
+    Friend WithEvents lblNomeMotivo As System.Windows.Forms.Label
+    Protected WithEvents Col_Motivo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_Pontos As DevExpress.XtraGrid.Columns.GridColumn
+End Class

@@ -1,0 +1,65 @@
+Partial Class FRM_Cadastro_Produtos_Servicos
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtTextoBotao As Controles.TextoNumerico
+    Friend WithEvents OutlookPanelBalanca As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents txtValidade2 As Controles.TextoNumerico
+    Friend WithEvents txtReceita As Controles.TextoNumerico
+    Friend WithEvents txtValidade1 As Controles.TextoNumerico
+    Friend WithEvents txtSetor As Controles.TextoNumerico
+    Friend WithEvents OutlookPanelFiscal As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents OutlookPanelGeral As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents chkAuditoria As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkCobrarConsumacao As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkCobrarServico As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents txtCreditosPromoter As Controles.TextoNumerico
+    Friend WithEvents txtPontosFidelidade As Controles.TextoNumerico
+    Friend WithEvents txtTeclaTerminal As Controles.TextoNumerico
+    Friend WithEvents txtQuantidadeMaximaVenda As Controles.TextoNumerico
+    Friend WithEvents OutlookPanelEstoque As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents txtQuantidadeMinima As Controles.TextoNumerico
+    Friend WithEvents txtUnidadeCompra As Controles.TextoNumerico
+    Friend WithEvents txtUnidadeVenda As Controles.TextoNumerico
+    Friend WithEvents txtFator As Controles.TextoNumerico
+    Friend WithEvents txtEstoque As Controles.TextoNumerico
+    Friend WithEvents OutlookPanelProducao As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents chkProcessado As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkProdutoComposto As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkPesavel As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkNaoExibirCardapio As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents lblDataAtualizacao As System.Windows.Forms.Label
+    Friend WithEvents lblOperador As System.Windows.Forms.Label
+    Friend WithEvents txtOperador As System.Windows.Forms.Label
+    Friend WithEvents txtDataAtualizacao As System.Windows.Forms.Label
+    Friend WithEvents lblDescricaoProduto As System.Windows.Forms.Label
+    Friend WithEvents txtDescricaoProduto As Controles.TextoNumerico
+    Friend WithEvents lblCorTouch2 As System.Windows.Forms.Label
+    Friend WithEvents lblTextoBotaoTouch As System.Windows.Forms.Label
+    Friend WithEvents lblCorTouch1 As System.Windows.Forms.Label
+    Friend WithEvents lblReceita As System.Windows.Forms.Label
+    Friend WithEvents lblSetor As System.Windows.Forms.Label
+    Friend WithEvents lblValidade1 As System.Windows.Forms.Label
+    Friend WithEvents lblValidade2 As System.Windows.Forms.Label
+    Friend WithEvents lblCreditosPromoter As System.Windows.Forms.Label
+    Friend WithEvents lblQtdeMaxima As System.Windows.Forms.Label
+    Friend WithEvents lblTeclaTerminal As System.Windows.Forms.Label
+    Friend WithEvents lblPontosFidelidade As System.Windows.Forms.Label
+    Friend WithEvents lblQtdeEncomendada As System.Windows.Forms.Label
+    Friend WithEvents lblUltimaCompra As System.Windows.Forms.Label
+    Friend WithEvents lblQtdeMinimaEstoque As System.Windows.Forms.Label
+    Friend WithEvents lblEstoque As System.Windows.Forms.Label
+    Friend WithEvents lbUnSaida As System.Windows.Forms.Label
+    Friend WithEvents lblFator As System.Windows.Forms.Label
+    Friend WithEvents lblQtde As System.Windows.Forms.Label
+    Friend WithEvents lblUnCompra As System.Windows.Forms.Label
+    Friend WithEvents txtMargemLucro As Controles.TextoNumerico
+    Friend WithEvents lblMargemLucro As System.Windows.Forms.Label
+    Friend WithEvents btCalcularMargemLucro As Stimulsoft.Controls.StiButton
+    Friend WithEvents cbLocalImpressao As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents lblLocalImpressao As System.Windows.Forms.Label
+    Friend WithEvents ColorEdit1 As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents ColorEdit2 As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents txtQuantidadeEstoque As Controles.TextoNumerico
+    Friend WithEvents txtGrupo As Controles.TextoNumerico
+
+End Class

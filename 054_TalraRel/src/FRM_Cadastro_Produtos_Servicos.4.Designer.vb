@@ -1,0 +1,66 @@
+Partial Class FRM_Cadastro_Produtos_Servicos
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents lblPrdPocket As System.Windows.Forms.Label
+    Friend WithEvents txtTextoPocket As Controles.TextoNumerico
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtPontoDesconto As Controles.TextoNumerico
+    Friend WithEvents lblPontoDesconto As System.Windows.Forms.Label
+    Friend WithEvents OutlookPanelAjustaPreco As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtDataAtualizacaoPreco As Controles.TextoNumerico
+    Friend WithEvents chkBloquearPreco As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtDataAtualizacaoNaoExibirnoCardapio As Controles.TextoNumerico
+    Friend WithEvents chkAtualizacaoNaoExibirCardapio As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtPeriodicidadeInventario As Controles.TextoNumerico
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtOrdemSubgrupo As Controles.TextoNumerico
+    Friend WithEvents txtOrdemMaisVendido As Controles.TextoNumerico
+    Friend WithEvents chkMaisVendido As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents gcComposicao As DevExpress.XtraGrid.GridControl
+    Friend WithEvents StiOutlookPanel1 As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents gcAdicional As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView7 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemImageComboBox4 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridView8 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents gcAColumNome As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gcAColumUnidade As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gcAColumCodigo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents txtPlano1 As Controles.TextoNumerico
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtPlano2 As Controles.TextoNumerico
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents chkImprimirMonitor As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkNaoVendavel As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents otlpnlPromocao As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents chkPromoHabilitado As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents txtPromoDataInicio As Controles.TextoNumerico
+    Friend WithEvents txtPromoDataFim As Controles.TextoNumerico
+    Friend WithEvents chkPromoSegunda As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkPromoTerca As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkPromoQuarta As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkPromoQuinta As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkPromoSexta As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkPromoSabado As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkPromoDomingo As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents txtPromoHoraInicio As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPromoHoraFim As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPromoPreco As Controles.TextoNumerico
+    Friend WithEvents chkPromoPercentual As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkVenderEmPromocao As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkApenasUmAdicional As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkAdicionalApenasCascata As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkExibeAdicional As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkNaoVenderAdicional As Stimulsoft.Controls.StiCheckBox
+
+End Class

@@ -1,0 +1,180 @@
+Imports System.Data
+Imports DevExpress.XtraBars
+Imports DevExpress.XtraEditors
+Imports DevExpress.Utils
+Imports System.Data.OleDb
+Imports DevExpress.XtraGrid
+Imports ClassesDraveDex.Produto
+Imports ClassesDraveDex
+Imports ClassesDraveDex.Configuracoes
+Imports DevExpress.XtraPrintingLinks
+Imports DevExpress.XtraPrinting
+Imports DevExpress.XtraGrid.Views.Grid
+Imports ClassesDraveDex.PrintLabel
+Imports System.Linq
+Imports TalraRel.ConsultaComHistoricoAlteracoes
+Imports TalraRel.MovimentacoesDeEstoqueHistorico
+
+Partial Public Class FRM_Consulta_Orcamento
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    ''' <summary>
+    ''' Loads one quote and its items from the store database. ehDAV switches the lookup key from
+    ''' quote number to DAV number. Returns Nothing when no quote matches.
+    ''' </summary>
+    Public Function ObterOrcamento(ByVal idOrcamento As Integer, ByVal codigoLoja As Integer, Optional ByVal ehDAV As Boolean = False, Optional ByVal servico As Boolean = False) As Orcamento
+        Dim dtOrcamento As DataTable
+        Dim objOrcamento As Orcamento = Nothing
+        Dim sql As String = "Execute [ORCAMENTO_Listar] "
+
+        If ehDAV Then
+            sql = sql & "@ID_DAV = " & Formata_Texto_Dados(CStr(idOrcamento))
+        Else
+            sql = sql & "@ID_ORCAMENTO = " & Formata_Texto_Dados(CStr(idOrcamento))
+        End If
+        sql = sql & ", @LOJA = " & Formata_Texto_Dados(CStr(codigoLoja))
+
+        dtOrcamento = ComCLS.CarregaDropGrid(Config.ConexaoDados, sql, "", False)
+
+        Dim row As DataRow
+        Dim dtItens As DataTable
+        Dim rowItem As DataRow
+        Dim item As ItemOrcamento
+
+        If Not dtOrcamento Is Nothing AndAlso dtOrcamento.Rows.Count > 0 Then
+            ' Only the first row is used, so any further rows are ignored.
+            row = dtOrcamento.Rows(0)
+            objOrcamento = New Orcamento()
+            ' These columns are read without a DBNull check, so a null value in any of them makes
+            ' the load throw.
+            objOrcamento.Numero = Integer.Parse(CStr(row("ID_ORCAMENTO")))
+            objOrcamento.CodigoLoja = Integer.Parse(CStr(row("Código Loja")))
+            objOrcamento.CodigoCliente = Integer.Parse(CStr(row("Código Cliente")))
+            ' The stored integer is cast straight to EstadoOrcamento without checking its range.
+            objOrcamento.Estado = CType(Integer.Parse(CStr(row("ESTADO_ORCAMENTO"))), EstadoOrcamento)
+            objOrcamento.Total = Decimal.Parse(CStr(row("TOTAL")))
+            objOrcamento.SubTotal = Decimal.Parse(CStr(row("SUBTOTAL")))
+            objOrcamento.Desconto = Decimal.Parse(CStr(row("DESCONTO")))
+            objOrcamento.ValorEntrega = Decimal.Parse(CStr(row("VALOR_ENTREGA")))
+            objOrcamento.NomeCliente = CStr(row("Nome Cliente"))
+            If IsDBNull(row("DOCUMENTO_CLIENTE")) Then
+                objOrcamento.DocumentoCliente = ""
+            Else
+                objOrcamento.DocumentoCliente = CStr(row("DOCUMENTO_CLIENTE"))
+            End If
+            objOrcamento.IdDAV = Integer.Parse(CStr(row("ID_DAV")))
+            objOrcamento.ImpressoECF = CBool(row("FLG_ECF"))
+            ' DataAlteracao and OperadorAlteracao stay unset on a quote that was never altered.
+            If Not row("DTALTERACAO") Is DBNull.Value Then
+                objOrcamento.DataAlteracao = Date.Parse(CStr(row("DTALTERACAO")))
+                objOrcamento.OperadorAlteracao = CStr(row("OPERADOR_ALT"))
+            End If
+            objOrcamento.DataCadastro = Date.Parse(CStr(row("DTCADASTRO")))
+            objOrcamento.OperadorCadastro = CStr(row("OPERADOR_CAD"))
+            If Not row("GuidVenda") Is DBNull.Value Then
+                objOrcamento.GuidVenda = CType(row("GuidVenda"), Guid)
+            End If
+
+            ' Itens is created before the items query, so a quote with no items comes back with an
+            ' empty list rather than Nothing.
+            objOrcamento.Itens = New ArrayList()
+
+            sql = "Execute [ITEM_ORCAMENTO_Listar] "
+            ' Items are fetched by the quote number read from the row, not by idOrcamento. When
+            ' ehDAV is set, idOrcamento holds the DAV number, so using it here would load the
+            ' wrong items.
+            sql = sql & "@ID_ORCAMENTO = " & Formata_Texto_Dados(CStr(objOrcamento.Numero))
+            sql = sql & ", @LOJA = " & Formata_Texto_Dados(CStr(objOrcamento.CodigoLoja))
+            ' Service quotes ask the procedure for service items as well and pass NULL for the
+            ' cancelled-text option.
+            If servico Then
+                sql &= ", @MOSTRA_TEXTO_CANCELADO = NULL, @MOSTRA_SERVICO = 1"
+            End If
+
+            dtItens = ComCLS.CarregaDropGrid(Config.ConexaoDados, sql, "", False)
+
+            For Each rowItem In dtItens.Rows
+                item = New ItemOrcamento()
+                item.CodigoProduto = CDbl(rowItem("Código Produto"))
+                item.DataAlteracao = CDate(rowItem("DT_ALTERACAO"))
+                item.NomeProduto = CStr(rowItem("Nome Produto"))
+                If Not IsDBNull(rowItem("OPERADOR")) Then
+                    item.Operador = CStr(rowItem("OPERADOR"))
+                End If
+                item.Preco = CDec(rowItem("PRECO"))
+                item.Quantidade = CDbl(rowItem("QUANTIDADE"))
+                item.Sequencial = CInt(rowItem("SEQ_ITEM_ORCAMENTO"))
+                If Not IsDBNull(rowItem("ID_TIPO_NOTA")) Then
+                    item.TipoNota = CType(CInt(rowItem("ID_TIPO_NOTA")), TipoNota)
+                End If
+                item.ValorDesconto = CDec(rowItem("DESCONTO"))
+                If Not IsDBNull(rowItem("DescontoSocioTorcedor")) Then
+                    item.DescontoSocioTorcedor = CDec(rowItem("DescontoSocioTorcedor"))
+                End If
+                item.Cancelado = CStr(rowItem("CANCELADO"))
+                item.BaixaOnLine = CBool(rowItem("ESTOQUE ONLINE"))
+                If Not rowItem("GuidVenda") Is DBNull.Value Then
+                    item.GuidVenda = CType(rowItem("GuidVenda"), Guid)
+                End If
+                objOrcamento.Itens.Add(item)
+            Next
+        End If
+
+        Return objOrcamento
+    End Function
+
+    Private Sub GridConsulta_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridConsulta.Click
+
+    End Sub
+
+    Private Sub GridOrcamentos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridOrcamentos.Click
+        ' The handler is called with Nothing for sender and args, so it must not depend on either.
+        btnMenuVisualizar_ItemClick(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' The tick-box column is unbound, and its values live in _SelectedRows, indexed by the data
+    ''' source row index rather than the visible row.
+    ''' </summary>
+    Private Sub GridOrcamentos_CustomUnboundColumnData(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.CustomColumnDataEventArgs) Handles GridOrcamentos.CustomUnboundColumnData
+        If e.Column.Name = "ColCheckBox" Then
+            If (e.IsGetData) Then
+                Try
+                    ' A missing list or an index past its end shows the row as unticked instead of
+                    ' raising.
+                    e.Value = _SelectedRows(e.ListSourceRowIndex)
+                Catch ex As Exception
+                    e.Value = False
+                End Try
+            End If
+            If (e.IsSetData) Then
+                Try
+                    _SelectedRows(e.ListSourceRowIndex) = e.Value
+                Catch ex As Exception
+                    ' A failed store is only logged, so the tick is lost without notice.
+                    ComCLS.cErro.GravaLogErro(ex, Me, "", False)
+                End Try
+            End If
+        End If
+    End Sub
+
+    Private Sub GridConsulta_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridConsulta.Enter
+
+    End Sub
+
+    Private Sub GridConsulta_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridConsulta.DoubleClick
+
+    End Sub
+
+    Private Sub GridOrcamentos_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridOrcamentos.KeyDown
+        If e.KeyValue = Keys.Enter Then
+            btnMenuVisualizar_ItemClick(Nothing, Nothing)
+            Exit Sub
+        End If
+
+    End Sub
+
+    Private Sub GridOrcamentos_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GridOrcamentos.KeyPress
+
+    End Sub
+End Class

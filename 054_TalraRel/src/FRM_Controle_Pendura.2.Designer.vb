@@ -1,0 +1,4 @@
+Partial Class FRM_Controle_Pendura
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,630 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FRM_Exporta_Cadastro_Funcionario
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Descartar substituições de formulário para limpar a lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+
+    'Exigido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'OBSERVAÇÃO: o procedimento a seguir é exigido pelo Windows Form Designer
+    'Pode ser modificado usando o Windows Form Designer. 
+    'Não o modifique usando o editor de códigos.
+    Friend WithEvents dlfMenu As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager
+    Friend WithEvents barMenu As DevExpress.XtraBars.Bar
+    Friend WithEvents cboMenuOperacoes As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuExportar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuMarcarTodos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuDesmarcaTodas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFim As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents imlMenu As System.Windows.Forms.ImageList
+    Friend WithEvents lblAguarde As DevExpress.XtraEditors.LabelControl
+    Private WithEvents AxActiveZip1 As AxACTIVEZIPLib.AxActiveZip
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Exporta_Cadastro_Funcionario))
+        Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl()
+        Me.lblAguarde = New DevExpress.XtraEditors.LabelControl()
+        Me.AxActiveZip1 = New AxACTIVEZIPLib.AxActiveZip()
+        Me.GridControlLojas = New DevExpress.XtraGrid.GridControl()
+        Me.GridView5 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridColumn1 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn3 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn4 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn5 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemImageComboBox3 = New DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox()
+        Me.GridView6 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.PbControl3 = New DevExpress.XtraEditors.ProgressBarControl()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.barMenu = New DevExpress.XtraBars.Bar()
+        Me.cboMenuOperacoes = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuExportar = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuMarcarTodos = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuDesmarcaTodas = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnFim = New DevExpress.XtraBars.BarButtonItem()
+        Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl1.SuspendLayout()
+        CType(Me.GridControlLojas, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageComboBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PbControl3.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.AxActiveZip1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PanelControl1
+        '
+        Me.PanelControl1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.PanelControl1.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.PanelControl1.Appearance.Options.UseBackColor = True
+        Me.PanelControl1.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.PanelControl1.Controls.Add(Me.lblAguarde)
+        Me.PanelControl1.Controls.Add(Me.GridControlLojas)
+        Me.PanelControl1.Controls.Add(Me.PbControl3)
+        Me.PanelControl1.Location = New System.Drawing.Point(8, 39)
+        Me.PanelControl1.Name = "PanelControl1"
+        Me.PanelControl1.Size = New System.Drawing.Size(696, 305)
+        Me.PanelControl1.TabIndex = 0
+        Me.PanelControl1.TabStop = True
+        '
+        'AxActiveZip1
+        '
+        Me.AxActiveZip1.Enabled = True
+        Me.AxActiveZip1.Location = New System.Drawing.Point(0, 0)
+        Me.AxActiveZip1.Name = "AxActiveZip1"
+        Me.AxActiveZip1.OcxState = CType(resources.GetObject("AxActiveZip1.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.AxActiveZip1.Size = New System.Drawing.Size(32, 32)
+        Me.AxActiveZip1.TabIndex = 503
+        '
+        'lblAguarde
+        '
+        Me.lblAguarde.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.lblAguarde.Appearance.BackColor2 = System.Drawing.Color.Maroon
+        Me.lblAguarde.Appearance.Font = New System.Drawing.Font("Arial", 14.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.lblAguarde.Appearance.ForeColor = System.Drawing.Color.White
+        Me.lblAguarde.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblAguarde.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.lblAguarde.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.lblAguarde.Location = New System.Drawing.Point(98, 117)
+        Me.lblAguarde.Name = "lblAguarde"
+        Me.lblAguarde.Size = New System.Drawing.Size(503, 51)
+        Me.lblAguarde.TabIndex = 497
+        Me.lblAguarde.Text = "Aguarde, enviando arquivos..."
+        Me.lblAguarde.Visible = False
+        '
+        'GridControlLojas
+        '
+        Me.GridControlLojas.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControlLojas.Location = New System.Drawing.Point(12, 8)
+        Me.GridControlLojas.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControlLojas.MainView = Me.GridView5
+        Me.GridControlLojas.Name = "GridControlLojas"
+        Me.GridControlLojas.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageComboBox3})
+        Me.GridControlLojas.Size = New System.Drawing.Size(672, 272)
+        Me.GridControlLojas.TabIndex = 73
+        Me.GridControlLojas.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView5, Me.GridView6})
+        '
+        'GridView5
+        '
+        Me.GridView5.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(154, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView5.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView5.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.EvenRow.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView5.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(59, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(156, Byte), Integer))
+        Me.GridView5.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView5.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView5.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView5.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView5.Appearance.GroupPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupRow.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView5.Appearance.GroupRow.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView5.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.GridView5.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView5.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView5.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.OddRow.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView5.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(88, Byte), Integer), CType(CType(129, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView5.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView5.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView5.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.Row.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.Row.Options.UseBackColor = True
+        Me.GridView5.Appearance.Row.Options.UseForeColor = True
+        Me.GridView5.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView5.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(69, Byte), Integer), CType(CType(126, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.GridView5.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView5.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView5.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView5.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn1, Me.GridColumn2, Me.GridColumn3, Me.GridColumn4, Me.GridColumn5})
+        Me.GridView5.CustomizationFormBounds = New System.Drawing.Rectangle(592, 337, 208, 154)
+        Me.GridView5.GridControl = Me.GridControlLojas
+        Me.GridView5.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.Hidden
+        Me.GridView5.GroupPanelText = "Arraste a coluna para agrupar."
+        Me.GridView5.GroupRowHeight = 0
+        Me.GridView5.Name = "GridView5"
+        Me.GridView5.OptionsBehavior.AllowIncrementalSearch = True
+        Me.GridView5.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView5.OptionsNavigation.UseTabKey = False
+        Me.GridView5.OptionsPrint.PrintDetails = True
+        Me.GridView5.OptionsPrint.PrintFilterInfo = True
+        Me.GridView5.OptionsPrint.PrintPreview = True
+        Me.GridView5.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView5.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView5.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView5.OptionsView.ShowIndicator = False
+        Me.GridView5.PaintStyleName = "Style3D"
+        '
+        'GridColumn1
+        '
+        Me.GridColumn1.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.GridColumn1.AppearanceCell.Options.UseForeColor = True
+        Me.GridColumn1.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn1.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn1.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.GridColumn1.AppearanceHeader.Options.UseForeColor = True
+        Me.GridColumn1.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn1.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn1.Caption = "[x]"
+        Me.GridColumn1.FieldName = "Marcar"
+        Me.GridColumn1.Name = "GridColumn1"
+        Me.GridColumn1.OptionsColumn.AllowMove = False
+        Me.GridColumn1.Visible = True
+        Me.GridColumn1.VisibleIndex = 0
+        Me.GridColumn1.Width = 92
+        '
+        'GridColumn2
+        '
+        Me.GridColumn2.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.GridColumn2.AppearanceCell.Options.UseForeColor = True
+        Me.GridColumn2.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn2.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn2.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.GridColumn2.AppearanceHeader.Options.UseForeColor = True
+        Me.GridColumn2.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn2.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn2.Caption = "Código"
+        Me.GridColumn2.FieldName = "Código Loja"
+        Me.GridColumn2.Name = "GridColumn2"
+        Me.GridColumn2.OptionsColumn.AllowEdit = False
+        Me.GridColumn2.OptionsColumn.AllowMove = False
+        Me.GridColumn2.OptionsColumn.ReadOnly = True
+        Me.GridColumn2.Visible = True
+        Me.GridColumn2.VisibleIndex = 1
+        Me.GridColumn2.Width = 128
+        '
+        'GridColumn3
+        '
+        Me.GridColumn3.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.GridColumn3.AppearanceCell.Options.UseForeColor = True
+        Me.GridColumn3.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn3.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.GridColumn3.AppearanceHeader.Options.UseForeColor = True
+        Me.GridColumn3.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn3.Caption = "Loja"
+        Me.GridColumn3.FieldName = "Nome Loja"
+        Me.GridColumn3.Name = "GridColumn3"
+        Me.GridColumn3.OptionsColumn.AllowEdit = False
+        Me.GridColumn3.OptionsColumn.AllowMove = False
+        Me.GridColumn3.OptionsColumn.ReadOnly = True
+        Me.GridColumn3.Visible = True
+        Me.GridColumn3.VisibleIndex = 2
+        Me.GridColumn3.Width = 290
+        '
+        'GridColumn4
+        '
+        Me.GridColumn4.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.GridColumn4.AppearanceCell.Options.UseForeColor = True
+        Me.GridColumn4.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn4.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn4.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.GridColumn4.AppearanceHeader.Options.UseForeColor = True
+        Me.GridColumn4.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn4.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn4.Caption = "Cidade"
+        Me.GridColumn4.FieldName = "Cidade"
+        Me.GridColumn4.Name = "GridColumn4"
+        Me.GridColumn4.OptionsColumn.AllowEdit = False
+        Me.GridColumn4.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn4.OptionsColumn.AllowMove = False
+        Me.GridColumn4.OptionsColumn.ReadOnly = True
+        Me.GridColumn4.Visible = True
+        Me.GridColumn4.VisibleIndex = 3
+        Me.GridColumn4.Width = 256
+        '
+        'GridColumn5
+        '
+        Me.GridColumn5.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.GridColumn5.AppearanceCell.Options.UseForeColor = True
+        Me.GridColumn5.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn5.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn5.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.GridColumn5.AppearanceHeader.Options.UseForeColor = True
+        Me.GridColumn5.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn5.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn5.Caption = "UF"
+        Me.GridColumn5.FieldName = "Estado"
+        Me.GridColumn5.Name = "GridColumn5"
+        Me.GridColumn5.OptionsColumn.AllowEdit = False
+        Me.GridColumn5.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn5.OptionsColumn.AllowMove = False
+        Me.GridColumn5.OptionsColumn.ReadOnly = True
+        Me.GridColumn5.Visible = True
+        Me.GridColumn5.VisibleIndex = 4
+        Me.GridColumn5.Width = 77
+        '
+        'RepositoryItemImageComboBox3
+        '
+        Me.RepositoryItemImageComboBox3.AutoHeight = False
+        Me.RepositoryItemImageComboBox3.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageComboBox3.Items.AddRange(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() {New DevExpress.XtraEditors.Controls.ImageComboBoxItem("", True, 1)})
+        Me.RepositoryItemImageComboBox3.Name = "RepositoryItemImageComboBox3"
+        '
+        'GridView6
+        '
+        Me.GridView6.GridControl = Me.GridControlLojas
+        Me.GridView6.Name = "GridView6"
+        '
+        'PbControl3
+        '
+        Me.PbControl3.Location = New System.Drawing.Point(12, 284)
+        Me.PbControl3.Name = "PbControl3"
+        Me.PbControl3.Properties.AccessibleName = "custom"
+        Me.PbControl3.Properties.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(172, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.PbControl3.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.HotFlat
+        Me.PbControl3.Properties.EndColor = System.Drawing.Color.MidnightBlue
+        Me.PbControl3.Properties.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.PbControl3.Properties.ProgressViewStyle = DevExpress.XtraEditors.Controls.ProgressViewStyle.Solid
+        Me.PbControl3.Properties.StartColor = System.Drawing.Color.CornflowerBlue
+        Me.PbControl3.Size = New System.Drawing.Size(672, 16)
+        Me.PbControl3.TabIndex = 49
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.GroupBox1.Location = New System.Drawing.Point(264, 352)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(248, 48)
+        Me.GroupBox1.TabIndex = 439
+        Me.GroupBox1.TabStop = False
+        '
+        'LabelControl1
+        '
+        Me.LabelControl1.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.LabelControl1.Appearance.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.LabelControl1.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.LabelControl1.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.LabelControl1.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.LabelControl1.Location = New System.Drawing.Point(0, 346)
+        Me.LabelControl1.Name = "LabelControl1"
+        Me.LabelControl1.Size = New System.Drawing.Size(714, 22)
+        Me.LabelControl1.TabIndex = 453
+        Me.LabelControl1.Text = " F2 - Exportar  |  F9 - [x] Todas  |  F10 - [ ] Todas"
+        '
+        'dlfMenu
+        '
+        Me.dlfMenu.LookAndFeel.SkinName = "TaldaviaMisterChefSkindefault"
+        '
+        'bmrMenu
+        '
+        Me.bmrMenu.AllowShowToolbarsPopup = False
+        Me.bmrMenu.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.barMenu})
+        Me.bmrMenu.DockControls.Add(Me.barDockControlTop)
+        Me.bmrMenu.DockControls.Add(Me.barDockControlBottom)
+        Me.bmrMenu.DockControls.Add(Me.barDockControlLeft)
+        Me.bmrMenu.DockControls.Add(Me.barDockControlRight)
+        Me.bmrMenu.Form = Me
+        Me.bmrMenu.Images = Me.imlMenu
+        Me.bmrMenu.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.cboMenuOperacoes, Me.btnFim, Me.btnMenuExportar, Me.btnMenuMarcarTodos, Me.btnMenuDesmarcaTodas})
+        Me.bmrMenu.LargeImages = Me.imlMenu
+        Me.bmrMenu.MaxItemId = 26
+        '
+        'barMenu
+        '
+        Me.barMenu.BarAppearance.Normal.BackColor = System.Drawing.Color.Black
+        Me.barMenu.BarAppearance.Normal.BackColor2 = System.Drawing.Color.Black
+        Me.barMenu.BarAppearance.Normal.BorderColor = System.Drawing.Color.Black
+        Me.barMenu.BarAppearance.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.barMenu.BarAppearance.Normal.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.barMenu.BarAppearance.Normal.Options.UseBackColor = True
+        Me.barMenu.BarAppearance.Normal.Options.UseBorderColor = True
+        Me.barMenu.BarAppearance.Normal.Options.UseForeColor = True
+        Me.barMenu.BarItemHorzIndent = 8
+        Me.barMenu.BarItemVertIndent = 1
+        Me.barMenu.BarName = "Tools"
+        Me.barMenu.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Top
+        Me.barMenu.DockCol = 0
+        Me.barMenu.DockRow = 0
+        Me.barMenu.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.barMenu.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.cboMenuOperacoes), New DevExpress.XtraBars.LinkPersistInfo(Me.btnFim)})
+        Me.barMenu.OptionsBar.AllowQuickCustomization = False
+        Me.barMenu.OptionsBar.DrawDragBorder = False
+        Me.barMenu.OptionsBar.MultiLine = True
+        Me.barMenu.OptionsBar.UseWholeRow = True
+        Me.barMenu.Text = "Tools"
+        '
+        'cboMenuOperacoes
+        '
+        Me.cboMenuOperacoes.Caption = "&Operações"
+        Me.cboMenuOperacoes.Id = 0
+        Me.cboMenuOperacoes.ImageIndex = 1
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.BackColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.BorderColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.ForeColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Disabled.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.BackColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.BorderColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Hovered.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Normal.BorderColor = System.Drawing.Color.Lime
+        Me.cboMenuOperacoes.ItemAppearance.Normal.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.BackColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.BorderColor = System.Drawing.Color.RosyBrown
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemAppearance.Pressed.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.BackColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.BorderColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Disabled.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.BackColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.BorderColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Hovered.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.BorderColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Normal.Options.UseForeColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.BackColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.BorderColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.Options.UseBackColor = True
+        Me.cboMenuOperacoes.ItemInMenuAppearance.Pressed.Options.UseBorderColor = True
+        Me.cboMenuOperacoes.LargeImageIndex = 0
+        Me.cboMenuOperacoes.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportar), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuMarcarTodos), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuDesmarcaTodas)})
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.BackColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.BorderColor = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(198, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.Options.UseForeColor = True
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.BackColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.BackColor2 = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.BorderColor = System.Drawing.Color.White
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.Options.UseForeColor = True
+        Me.cboMenuOperacoes.Name = "cboMenuOperacoes"
+        Me.cboMenuOperacoes.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'btnMenuExportar
+        '
+        Me.btnMenuExportar.Caption = "Exportar"
+        Me.btnMenuExportar.Id = 22
+        Me.btnMenuExportar.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F2)
+        Me.btnMenuExportar.Name = "btnMenuExportar"
+        '
+        'btnMenuMarcarTodos
+        '
+        Me.btnMenuMarcarTodos.Caption = "[x] Todas"
+        Me.btnMenuMarcarTodos.Id = 24
+        Me.btnMenuMarcarTodos.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F9)
+        Me.btnMenuMarcarTodos.Name = "btnMenuMarcarTodos"
+        '
+        'btnMenuDesmarcaTodas
+        '
+        Me.btnMenuDesmarcaTodas.Caption = "[  ] Todas"
+        Me.btnMenuDesmarcaTodas.Id = 25
+        Me.btnMenuDesmarcaTodas.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F10)
+        Me.btnMenuDesmarcaTodas.Name = "btnMenuDesmarcaTodas"
+        '
+        'btnFim
+        '
+        Me.btnFim.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.btnFim.Caption = "&Fim"
+        Me.btnFim.Id = 21
+        Me.btnFim.ImageIndex = 0
+        Me.btnFim.Name = "btnFim"
+        Me.btnFim.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'barDockControlTop
+        '
+        Me.barDockControlTop.CausesValidation = False
+        Me.barDockControlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.barDockControlTop.Location = New System.Drawing.Point(0, 0)
+        Me.barDockControlTop.Size = New System.Drawing.Size(714, 37)
+        '
+        'barDockControlBottom
+        '
+        Me.barDockControlBottom.CausesValidation = False
+        Me.barDockControlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.barDockControlBottom.Location = New System.Drawing.Point(0, 368)
+        Me.barDockControlBottom.Size = New System.Drawing.Size(714, 0)
+        '
+        'barDockControlLeft
+        '
+        Me.barDockControlLeft.CausesValidation = False
+        Me.barDockControlLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.barDockControlLeft.Location = New System.Drawing.Point(0, 37)
+        Me.barDockControlLeft.Size = New System.Drawing.Size(0, 331)
+        '
+        'barDockControlRight
+        '
+        Me.barDockControlRight.CausesValidation = False
+        Me.barDockControlRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.barDockControlRight.Location = New System.Drawing.Point(714, 37)
+        Me.barDockControlRight.Size = New System.Drawing.Size(0, 331)
+        '
+        'imlMenu
+        '
+        Me.imlMenu.ImageStream = CType(resources.GetObject("imlMenu.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imlMenu.TransparentColor = System.Drawing.Color.Transparent
+        Me.imlMenu.Images.SetKeyName(0, "PbMenuFim.DisabledImage.gif")
+        Me.imlMenu.Images.SetKeyName(1, "PowerButtonOperacoes.Image.gif")
+        '
+        'FRM_Exporta_Cadastro_Funcionario
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(198, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(714, 368)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.LabelControl1)
+        Me.Controls.Add(Me.PanelControl1)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.barDockControlLeft)
+        Me.Controls.Add(Me.barDockControlRight)
+        Me.Controls.Add(Me.barDockControlBottom)
+        Me.Controls.Add(Me.barDockControlTop)
+        Me.Controls.Add(Me.AxActiveZip1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FRM_Exporta_Cadastro_Funcionario"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = ":: Exporta Cadastro de Funcionários para Lojas ::"
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl1.ResumeLayout(False)
+        CType(Me.GridControlLojas, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageComboBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PbControl3.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AxActiveZip1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GridControlLojas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemImageComboBox3 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PbControl3 As DevExpress.XtraEditors.ProgressBarControl
+End Class

@@ -1,0 +1,66 @@
+Partial Class FRM_Pagamento
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnAssinadaTouch As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCortesiaTouch As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents txtSubtotal As DevExpress.XtraEditors.LabelControl
+    Public WithEvents txtDesconto As DevExpress.XtraEditors.LabelControl
+    Public WithEvents txtServico As DevExpress.XtraEditors.LabelControl
+    Public WithEvents txtTotal As DevExpress.XtraEditors.LabelControl
+    Public WithEvents txtTrocoDiferenca As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager
+    Friend WithEvents barMenu As DevExpress.XtraBars.Bar
+    Friend WithEvents btnMenuOperacoes As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuCPF_CNPJ As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuGaveta As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuDesconto As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuFuncao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFim As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl2 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl4 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents imlMenu As System.Windows.Forms.ImageList
+    Friend WithEvents RepositoryItemImageEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemImageEdit
+    Friend WithEvents RepositoryItemTextEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents dlfMenu As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents btnMenuOperacaoTouch As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuCalculadora As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuGaveta_SemImprimir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuFidelidadeWeb As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuDivideCupom As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuValetes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuNumNotaFiscal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuConferencia As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuTEF As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuTEFHipercard As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuTEFPadrao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuFidelidade As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuCancelaDivideCupom As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents StaticBarRetornoTouch As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents txtExibeMesa As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents ListaDetalhesTouch As System.Windows.Forms.ListView
+    Friend WithEvents Col_FormaPgto As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Col_Valor As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Col_Cartao As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Col_Ticket As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Col_Cliente As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lblAprovacaoTEF As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblBarraRodape As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnMenuFiscal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuBNF As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnReceberBNF As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBNF_TEF As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBNF_Divide As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents pnlInfosFidelidadeWeb As System.Windows.Forms.Panel
+    Friend WithEvents lblSaldoPontoFidelidade As System.Windows.Forms.Label
+    Friend WithEvents lblPontoFidelidadeGanhar As System.Windows.Forms.Label
+    Friend WithEvents pnlInfosFidelidadeWebTouch As System.Windows.Forms.Panel
+    Friend WithEvents lblSaldoPontoFidelidadeTouch As System.Windows.Forms.Label
+    Friend WithEvents lblPontoFidelidadeGanharTouch As System.Windows.Forms.Label
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+
+End Class

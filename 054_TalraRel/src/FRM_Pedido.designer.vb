@@ -1,0 +1,72 @@
+Partial Class FRM_Pedido
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents ColumnCodigo As System.Windows.Forms.ColumnHeader
+    Protected Friend WithEvents ColunaProduto As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColunaQtde As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColunaPreco As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColunaValor As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColunaPercentDesc As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColunaValorDesc As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColunaTipoNota As System.Windows.Forms.ColumnHeader
+    Friend WithEvents timer_Orcamento As System.Timers.Timer
+    Friend WithEvents cbTipoNota As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents StiOutlookBarInfosProdutos As Stimulsoft.Controls.StiOutlookBar
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtCidadeEntrega As Controles.TextoNumerico
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtBairroEntrega As Controles.TextoNumerico
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtDtRetorno As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtDtEntrega As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents txtComplementoEntrega As Controles.TextoNumerico
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtEnderecoEntrega As Controles.TextoNumerico
+    Friend WithEvents txtUFEntrega As Controles.TextoNumerico
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtNumeroEntrega As Controles.TextoNumerico
+    Friend WithEvents txtCEPEntrega As Controles.TextoNumerico
+    Friend WithEvents ColunaSaldo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents ColunaCodigoConta As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColunaNomeConta As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemImageComboBox2 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn7 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn8 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn9 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemImageComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents StiOutlookPagamentos As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents StiOutlookHistorico As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents chkRetirada As System.Windows.Forms.CheckBox
+    Friend WithEvents stiOutlookPanelEntrega As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents btnCopiarEndereco As Stimulsoft.Controls.StiButton
+    Friend WithEvents btnLimparEndereco As Stimulsoft.Controls.StiButton
+    Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl4 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl2 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager
+    Friend WithEvents barMenu As DevExpress.XtraBars.Bar
+    Friend WithEvents btnMenuOperacoes As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuConsultarPedido As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuImprimir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuRecebimento As DevExpress.XtraBars.BarButtonItem
+
+End Class

@@ -1,0 +1,1511 @@
+Partial Class FRM_Producao_Compostos
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Producao_Compostos))
+        Dim SerializableAppearanceObject1 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.GridControl1 = New DevExpress.XtraGrid.GridControl
+        Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.ColGrupo = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColSubgrupo = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColCodigo = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColProduto = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColQtdeSaida = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.Calculadora = New DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+        Me.ColPreço = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColValor = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColUnidade = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColPerdas = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColFinalizado = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.RepositoryItemLookUpEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+        Me.Calendario = New DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+        Me.EditaTexto = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+        Me.EditaCalculadora = New DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+        Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.Button1 = New System.Windows.Forms.Button
+        Me.Button2 = New System.Windows.Forms.Button
+        Me.txtUnidadeCompra = New Controles.TextoNumerico
+        Me.txtFator = New Controles.TextoNumerico
+        Me.lblFator = New System.Windows.Forms.Label
+        Me.lblUnCompra = New System.Windows.Forms.Label
+        Me.lblNomeProduto = New System.Windows.Forms.Label
+        Me.lblCodigoProduto = New System.Windows.Forms.Label
+        Me.txtPrecoCompra = New Controles.TextoNumerico
+        Me.lblPrecoCompra = New System.Windows.Forms.Label
+        Me.txtCodigoProduto = New Controles.TextoNumerico
+        Me.GridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.PanelControl2 = New DevExpress.XtraEditors.PanelControl
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox
+        Me.GroupBox4 = New System.Windows.Forms.GroupBox
+        Me.btnAdicionar = New DevExpress.XtraEditors.SimpleButton
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.chkProcessado = New DevExpress.XtraEditors.CheckEdit
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.txtUnidadeVenda = New Controles.TextoNumerico
+        Me.txtQtdeTransferencia = New Controles.TextoNumerico
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.txtNomeProduto = New Controles.TextoNumerico
+        Me.txtGrupo = New Controles.TextoNumerico
+        Me.txtSubgrupo = New Controles.TextoNumerico
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox
+        Me.cboOperacao = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.barMenu = New DevExpress.XtraBars.Bar
+        Me.btnMenuOperacoes = New DevExpress.XtraBars.BarSubItem
+        Me.btnMenuGravar = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuOperacoesCancelamento = New DevExpress.XtraBars.BarSubItem
+        Me.btnMenuOperacoesCancelamentoLinha = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuOperacoesCancelamentoTotal = New DevExpress.XtraBars.BarButtonItem
+        Me.btMenuImpressos = New DevExpress.XtraBars.BarSubItem
+        Me.btnMenuImprimeProdutos = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuExportar = New DevExpress.XtraBars.BarSubItem
+        Me.btnMenuExportarExcel = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuExportarHtml = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuExportarTXT = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuCadastros = New DevExpress.XtraBars.BarSubItem
+        Me.btnMenuCadastroLojas = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuCadastroEstoque = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuCadastroProdutos = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuCadastroComposicoes = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuCadastroGrupoSubgrupo = New DevExpress.XtraBars.BarButtonItem
+        Me.btnFim = New DevExpress.XtraBars.BarButtonItem
+        Me.BarDockControl1 = New DevExpress.XtraBars.BarDockControl
+        Me.BarDockControl2 = New DevExpress.XtraBars.BarDockControl
+        Me.BarDockControl3 = New DevExpress.XtraBars.BarDockControl
+        Me.BarDockControl4 = New DevExpress.XtraBars.BarDockControl
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        Me.btnMenuOperacoesSelecionarGrupos = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuOperacoesSelecionarSubgrupos = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuOperacoesSelecionarFornecedores = New DevExpress.XtraBars.BarButtonItem
+        Me.btnMenuOperacoesSelecionarPeriodicidade = New DevExpress.XtraBars.BarButtonItem
+        Me.RepositoryItemImageEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemImageEdit
+        Me.RepositoryItemTextEdit3 = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+        Me.txtData = New Controles.TextoNumerico
+        Me.txtResponsavel = New Controles.TextoNumerico
+        Me.txtCodigoInventario = New Controles.TextoNumerico
+        Me.chkEncerrada = New DevExpress.XtraEditors.CheckEdit
+        Me.Label9 = New System.Windows.Forms.Label
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.lblAguarde = New DevExpress.XtraEditors.LabelControl
+        Me.lblBarraRodape = New DevExpress.XtraEditors.LabelControl
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Calculadora, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Calendario, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Calendario.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.EditaTexto, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.EditaCalculadora, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl2.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.GroupBox4.SuspendLayout()
+        CType(Me.chkProcessado.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox3.SuspendLayout()
+        CType(Me.cboOperacao.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemTextEdit3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkEncerrada.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(616, 400)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(304, 48)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox1.TabIndex = 445
+        Me.PictureBox1.TabStop = False
+        Me.PictureBox1.Visible = False
+        '
+        'GridControl1
+        '
+        Me.GridControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControl1.Location = New System.Drawing.Point(11, 176)
+        Me.GridControl1.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControl1.MainView = Me.GridView2
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.Calculadora, Me.RepositoryItemLookUpEdit1, Me.Calendario, Me.EditaTexto, Me.EditaCalculadora})
+        Me.GridControl1.Size = New System.Drawing.Size(977, 460)
+        Me.GridControl1.TabIndex = 1
+        Me.GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView2, Me.GridView3})
+        '
+        'GridView2
+        '
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(154, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView2.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView2.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(59, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(156, Byte), Integer))
+        Me.GridView2.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView2.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.FocusedCell.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseFont = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView2.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView2.Appearance.FocusedRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseFont = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseFont = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupFooter.Font = New System.Drawing.Font("Arial", 9.75!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.GridView2.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseFont = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.GroupPanel.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.GroupPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseFont = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView2.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseTextOptions = True
+        Me.GridView2.Appearance.HeaderPanel.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
+        Me.GridView2.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView2.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.Options.UseFont = True
+        Me.GridView2.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(88, Byte), Integer), CType(CType(129, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView2.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView2.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Row.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.Row.Options.UseBackColor = True
+        Me.GridView2.Appearance.Row.Options.UseFont = True
+        Me.GridView2.Appearance.Row.Options.UseForeColor = True
+        Me.GridView2.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(69, Byte), Integer), CType(CType(126, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.GridView2.Appearance.SelectedRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseFont = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView2.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.GridView2.AppearancePrint.EvenRow.Font = New System.Drawing.Font("Arial", 6.75!)
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.EvenRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.AppearancePrint.FilterPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.FilterPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.FooterPanel.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.FooterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.FooterPanel.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView2.AppearancePrint.GroupFooter.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.Font = New System.Drawing.Font("Arial", 9.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.GridView2.AppearancePrint.GroupFooter.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseFont = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.GroupFooter.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView2.AppearancePrint.GroupFooter.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
+        Me.GridView2.AppearancePrint.GroupRow.BackColor = System.Drawing.Color.LightGray
+        Me.GridView2.AppearancePrint.GroupRow.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupRow.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.GroupRow.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridView2.AppearancePrint.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.GridView2.AppearancePrint.HeaderPanel.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.HeaderPanel.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Lines.BackColor = System.Drawing.Color.Transparent
+        Me.GridView2.AppearancePrint.Lines.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Lines.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.Lines.Options.UseFont = True
+        Me.GridView2.AppearancePrint.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.OddRow.Font = New System.Drawing.Font("Arial", 6.75!)
+        Me.GridView2.AppearancePrint.OddRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.OddRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.OddRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.OddRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.AppearancePrint.Preview.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Preview.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Row.Font = New System.Drawing.Font("Arial", 6.75!)
+        Me.GridView2.AppearancePrint.Row.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Row.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.Row.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView2.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.ColGrupo, Me.ColSubgrupo, Me.ColCodigo, Me.ColProduto, Me.ColQtdeSaida, Me.ColPreço, Me.ColValor, Me.ColUnidade, Me.ColPerdas, Me.ColFinalizado})
+        Me.GridView2.CustomizationFormBounds = New System.Drawing.Rectangle(806, 491, 208, 154)
+        Me.GridView2.GridControl = Me.GridControl1
+        Me.GridView2.GroupCount = 3
+        Me.GridView2.GroupPanelText = "Arraste a Coluna aqui para agrupar."
+        Me.GridView2.GroupRowHeight = 0
+        Me.GridView2.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantidade", Me.ColQtdeSaida, "{0:n4}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Perdas", Me.ColPerdas, "{0:n4}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor", Me.ColValor, "{0:n2}")})
+        Me.GridView2.Name = "GridView2"
+        Me.GridView2.OptionsBehavior.AllowIncrementalSearch = True
+        Me.GridView2.OptionsBehavior.AutoExpandAllGroups = True
+        Me.GridView2.OptionsLayout.Columns.RemoveOldColumns = False
+        Me.GridView2.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView2.OptionsPrint.PrintDetails = True
+        Me.GridView2.OptionsPrint.PrintFilterInfo = True
+        Me.GridView2.OptionsPrint.PrintHorzLines = False
+        Me.GridView2.OptionsPrint.PrintPreview = True
+        Me.GridView2.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView2.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView2.OptionsView.ShowFooter = True
+        Me.GridView2.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView2.OptionsView.ShowIndicator = False
+        Me.GridView2.PaintStyleName = "MixedXP"
+        Me.GridView2.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColGrupo, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColSubgrupo, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColCodigo, DevExpress.Data.ColumnSortOrder.Ascending)})
+        '
+        'ColGrupo
+        '
+        Me.ColGrupo.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColGrupo.AppearanceCell.Options.UseFont = True
+        Me.ColGrupo.AppearanceCell.Options.UseTextOptions = True
+        Me.ColGrupo.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColGrupo.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColGrupo.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColGrupo.Caption = "Grupo"
+        Me.ColGrupo.FieldName = "Grupo"
+        Me.ColGrupo.Name = "ColGrupo"
+        Me.ColGrupo.OptionsColumn.AllowEdit = False
+        Me.ColGrupo.OptionsColumn.AllowFocus = False
+        Me.ColGrupo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColGrupo.OptionsColumn.ReadOnly = True
+        Me.ColGrupo.OptionsFilter.AllowAutoFilter = False
+        Me.ColGrupo.OptionsFilter.AllowFilter = False
+        Me.ColGrupo.Width = 181
+        '
+        'ColSubgrupo
+        '
+        Me.ColSubgrupo.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColSubgrupo.AppearanceCell.Options.UseFont = True
+        Me.ColSubgrupo.AppearanceCell.Options.UseTextOptions = True
+        Me.ColSubgrupo.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColSubgrupo.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColSubgrupo.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColSubgrupo.Caption = "Subgrupo"
+        Me.ColSubgrupo.FieldName = "Subgrupo"
+        Me.ColSubgrupo.Name = "ColSubgrupo"
+        Me.ColSubgrupo.OptionsColumn.AllowEdit = False
+        Me.ColSubgrupo.OptionsColumn.AllowFocus = False
+        Me.ColSubgrupo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColSubgrupo.OptionsColumn.ReadOnly = True
+        Me.ColSubgrupo.OptionsFilter.AllowAutoFilter = False
+        Me.ColSubgrupo.OptionsFilter.AllowFilter = False
+        Me.ColSubgrupo.Width = 138
+        '
+        'ColCodigo
+        '
+        Me.ColCodigo.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColCodigo.AppearanceCell.Options.UseFont = True
+        Me.ColCodigo.AppearanceCell.Options.UseTextOptions = True
+        Me.ColCodigo.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCodigo.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColCodigo.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCodigo.Caption = "Código"
+        Me.ColCodigo.FieldName = "Código Produto"
+        Me.ColCodigo.Name = "ColCodigo"
+        Me.ColCodigo.OptionsColumn.AllowEdit = False
+        Me.ColCodigo.OptionsColumn.AllowFocus = False
+        Me.ColCodigo.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCodigo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCodigo.OptionsColumn.ReadOnly = True
+        Me.ColCodigo.OptionsFilter.AllowAutoFilter = False
+        Me.ColCodigo.OptionsFilter.AllowFilter = False
+        Me.ColCodigo.Visible = True
+        Me.ColCodigo.VisibleIndex = 0
+        Me.ColCodigo.Width = 217
+        '
+        'ColProduto
+        '
+        Me.ColProduto.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColProduto.AppearanceCell.Options.UseFont = True
+        Me.ColProduto.AppearanceCell.Options.UseTextOptions = True
+        Me.ColProduto.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColProduto.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColProduto.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColProduto.Caption = "Produto"
+        Me.ColProduto.FieldName = "Nome Produto"
+        Me.ColProduto.Name = "ColProduto"
+        Me.ColProduto.OptionsColumn.AllowEdit = False
+        Me.ColProduto.OptionsColumn.AllowFocus = False
+        Me.ColProduto.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColProduto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColProduto.OptionsColumn.ReadOnly = True
+        Me.ColProduto.OptionsFilter.AllowAutoFilter = False
+        Me.ColProduto.OptionsFilter.AllowFilter = False
+        Me.ColProduto.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Nome Produto", "Total Itens: {0:n0}")})
+        Me.ColProduto.Visible = True
+        Me.ColProduto.VisibleIndex = 0
+        Me.ColProduto.Width = 269
+        '
+        'ColQtdeSaida
+        '
+        Me.ColQtdeSaida.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColQtdeSaida.AppearanceCell.Options.UseFont = True
+        Me.ColQtdeSaida.AppearanceCell.Options.UseTextOptions = True
+        Me.ColQtdeSaida.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColQtdeSaida.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColQtdeSaida.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColQtdeSaida.Caption = "Saída"
+        Me.ColQtdeSaida.ColumnEdit = Me.Calculadora
+        Me.ColQtdeSaida.DisplayFormat.FormatString = "{0:n3}"
+        Me.ColQtdeSaida.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColQtdeSaida.FieldName = "Quantidade"
+        Me.ColQtdeSaida.Name = "ColQtdeSaida"
+        Me.ColQtdeSaida.OptionsColumn.AllowEdit = False
+        Me.ColQtdeSaida.OptionsColumn.AllowFocus = False
+        Me.ColQtdeSaida.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[False]
+        Me.ColQtdeSaida.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColQtdeSaida.OptionsColumn.ReadOnly = True
+        Me.ColQtdeSaida.OptionsFilter.AllowAutoFilter = False
+        Me.ColQtdeSaida.OptionsFilter.AllowFilter = False
+        Me.ColQtdeSaida.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantidade", "{0:n4}")})
+        Me.ColQtdeSaida.Visible = True
+        Me.ColQtdeSaida.VisibleIndex = 1
+        Me.ColQtdeSaida.Width = 119
+        '
+        'Calculadora
+        '
+        Me.Calculadora.AutoHeight = False
+        Me.Calculadora.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.Calculadora.ButtonsStyle = DevExpress.XtraEditors.Controls.BorderStyles.Office2003
+        Me.Calculadora.CloseUpKey = New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.Delete)
+        Me.Calculadora.Mask.EditMask = "{0:n2}"
+        Me.Calculadora.Name = "Calculadora"
+        Me.Calculadora.ShowCloseButton = True
+        Me.Calculadora.ValidateOnEnterKey = True
+        '
+        'ColPreço
+        '
+        Me.ColPreço.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColPreço.AppearanceCell.Options.UseFont = True
+        Me.ColPreço.AppearanceCell.Options.UseTextOptions = True
+        Me.ColPreço.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColPreço.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColPreço.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColPreço.Caption = "Preço Un."
+        Me.ColPreço.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColPreço.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColPreço.FieldName = "Preço"
+        Me.ColPreço.Name = "ColPreço"
+        Me.ColPreço.OptionsColumn.AllowEdit = False
+        Me.ColPreço.OptionsColumn.AllowFocus = False
+        Me.ColPreço.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[False]
+        Me.ColPreço.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPreço.OptionsColumn.ReadOnly = True
+        Me.ColPreço.OptionsFilter.AllowAutoFilter = False
+        Me.ColPreço.OptionsFilter.AllowFilter = False
+        Me.ColPreço.Visible = True
+        Me.ColPreço.VisibleIndex = 4
+        Me.ColPreço.Width = 105
+        '
+        'ColValor
+        '
+        Me.ColValor.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColValor.AppearanceCell.Options.UseFont = True
+        Me.ColValor.AppearanceCell.Options.UseTextOptions = True
+        Me.ColValor.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColValor.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColValor.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColValor.Caption = "Valor"
+        Me.ColValor.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColValor.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColValor.FieldName = "Valor"
+        Me.ColValor.Name = "ColValor"
+        Me.ColValor.OptionsColumn.AllowEdit = False
+        Me.ColValor.OptionsColumn.AllowFocus = False
+        Me.ColValor.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[False]
+        Me.ColValor.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValor.OptionsColumn.ReadOnly = True
+        Me.ColValor.OptionsFilter.AllowAutoFilter = False
+        Me.ColValor.OptionsFilter.AllowFilter = False
+        Me.ColValor.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor", "{0:n2}")})
+        Me.ColValor.Visible = True
+        Me.ColValor.VisibleIndex = 5
+        Me.ColValor.Width = 112
+        '
+        'ColUnidade
+        '
+        Me.ColUnidade.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColUnidade.AppearanceCell.Options.UseFont = True
+        Me.ColUnidade.Caption = "Un"
+        Me.ColUnidade.FieldName = "Unidade"
+        Me.ColUnidade.Name = "ColUnidade"
+        Me.ColUnidade.OptionsColumn.AllowEdit = False
+        Me.ColUnidade.OptionsColumn.AllowFocus = False
+        Me.ColUnidade.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[False]
+        Me.ColUnidade.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColUnidade.OptionsColumn.ReadOnly = True
+        Me.ColUnidade.OptionsFilter.AllowAutoFilter = False
+        Me.ColUnidade.OptionsFilter.AllowFilter = False
+        Me.ColUnidade.Visible = True
+        Me.ColUnidade.VisibleIndex = 3
+        Me.ColUnidade.Width = 50
+        '
+        'ColPerdas
+        '
+        Me.ColPerdas.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColPerdas.AppearanceCell.Options.UseFont = True
+        Me.ColPerdas.AppearanceCell.Options.UseTextOptions = True
+        Me.ColPerdas.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColPerdas.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColPerdas.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColPerdas.Caption = "Perda"
+        Me.ColPerdas.ColumnEdit = Me.Calculadora
+        Me.ColPerdas.DisplayFormat.FormatString = "{0:n3}"
+        Me.ColPerdas.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColPerdas.FieldName = "Perdas"
+        Me.ColPerdas.Name = "ColPerdas"
+        Me.ColPerdas.OptionsColumn.AllowEdit = False
+        Me.ColPerdas.OptionsColumn.AllowFocus = False
+        Me.ColPerdas.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[False]
+        Me.ColPerdas.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPerdas.OptionsColumn.ReadOnly = True
+        Me.ColPerdas.OptionsFilter.AllowAutoFilter = False
+        Me.ColPerdas.OptionsFilter.AllowFilter = False
+        Me.ColPerdas.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Perdas", "{0:n4}")})
+        Me.ColPerdas.Visible = True
+        Me.ColPerdas.VisibleIndex = 2
+        Me.ColPerdas.Width = 103
+        '
+        'ColFinalizado
+        '
+        Me.ColFinalizado.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColFinalizado.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColFinalizado.AppearanceCell.Options.UseFont = True
+        Me.ColFinalizado.AppearanceCell.Options.UseForeColor = True
+        Me.ColFinalizado.AppearanceCell.Options.UseTextOptions = True
+        Me.ColFinalizado.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.ColFinalizado.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColFinalizado.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColFinalizado.AppearanceHeader.Options.UseFont = True
+        Me.ColFinalizado.AppearanceHeader.Options.UseForeColor = True
+        Me.ColFinalizado.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColFinalizado.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.ColFinalizado.Caption = "Finalizado"
+        Me.ColFinalizado.FieldName = "Finalizado"
+        Me.ColFinalizado.Name = "ColFinalizado"
+        Me.ColFinalizado.OptionsColumn.AllowEdit = False
+        Me.ColFinalizado.OptionsColumn.AllowFocus = False
+        Me.ColFinalizado.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[False]
+        Me.ColFinalizado.OptionsColumn.AllowMove = False
+        Me.ColFinalizado.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColFinalizado.OptionsColumn.ReadOnly = True
+        Me.ColFinalizado.OptionsFilter.AllowAutoFilter = False
+        Me.ColFinalizado.OptionsFilter.AllowFilter = False
+        Me.ColFinalizado.Visible = True
+        Me.ColFinalizado.VisibleIndex = 6
+        '
+        'RepositoryItemLookUpEdit1
+        '
+        Me.RepositoryItemLookUpEdit1.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.RepositoryItemLookUpEdit1.Appearance.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.Appearance.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.Appearance.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AutoHeight = False
+        Me.RepositoryItemLookUpEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemLookUpEdit1.CaseSensitiveSearch = True
+        Me.RepositoryItemLookUpEdit1.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.RepositoryItemLookUpEdit1.CloseUpKey = New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.Delete)
+        Me.RepositoryItemLookUpEdit1.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Código Fornecedor", "Código", 10, DevExpress.Utils.FormatType.None, "", False, DevExpress.Utils.HorzAlignment.Default), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Fornecedor", "Fornecedor", 25, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Default, DevExpress.Data.ColumnSortOrder.Ascending)})
+        Me.RepositoryItemLookUpEdit1.Name = "RepositoryItemLookUpEdit1"
+        Me.RepositoryItemLookUpEdit1.NullText = ""
+        Me.RepositoryItemLookUpEdit1.PopupBorderStyle = DevExpress.XtraEditors.Controls.PopupBorderStyles.Flat
+        Me.RepositoryItemLookUpEdit1.SortColumnIndex = 1
+        Me.RepositoryItemLookUpEdit1.ValidateOnEnterKey = True
+        '
+        'Calendario
+        '
+        Me.Calendario.AutoHeight = False
+        Me.Calendario.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.Calendario.Name = "Calendario"
+        Me.Calendario.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        '
+        'EditaTexto
+        '
+        Me.EditaTexto.AutoHeight = False
+        Me.EditaTexto.MaxLength = 50
+        Me.EditaTexto.Name = "EditaTexto"
+        '
+        'EditaCalculadora
+        '
+        Me.EditaCalculadora.AutoHeight = False
+        Me.EditaCalculadora.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.EditaCalculadora.Name = "EditaCalculadora"
+        '
+        'GridView3
+        '
+        Me.GridView3.GridControl = Me.GridControl1
+        Me.GridView3.Name = "GridView3"
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(698, 10)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(75, 23)
+        Me.Button1.TabIndex = 445
+        Me.Button1.Text = "Item"
+        Me.Button1.Visible = False
+        '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(604, 12)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(88, 23)
+        Me.Button2.TabIndex = 446
+        Me.Button2.Text = "Remove Item"
+        Me.Button2.Visible = False
+        '
+        'txtUnidadeCompra
+        '
+        Me.txtUnidadeCompra.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtUnidadeCompra.BackColor = System.Drawing.Color.White
+        Me.txtUnidadeCompra.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtUnidadeCompra.Enabled = False
+        Me.txtUnidadeCompra.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtUnidadeCompra.Foco = Controles.TextoNumerico.TipoGotFocus.Selecionar
+        Me.txtUnidadeCompra.ForeColor = System.Drawing.Color.Navy
+        Me.txtUnidadeCompra.Formatacao = Controles.TextoNumerico.TipoFormatacao.Texto
+        Me.txtUnidadeCompra.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtUnidadeCompra.Location = New System.Drawing.Point(488, 88)
+        Me.txtUnidadeCompra.MaxLength = 4
+        Me.txtUnidadeCompra.MostrarMensagem = True
+        Me.txtUnidadeCompra.Name = "txtUnidadeCompra"
+        Me.txtUnidadeCompra.Size = New System.Drawing.Size(56, 21)
+        Me.txtUnidadeCompra.TabIndex = 8
+        Me.txtUnidadeCompra.TabStop = False
+        Me.txtUnidadeCompra.Text = "CX"
+        '
+        'txtFator
+        '
+        Me.txtFator.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtFator.BackColor = System.Drawing.Color.White
+        Me.txtFator.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtFator.Enabled = False
+        Me.txtFator.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtFator.Foco = Controles.TextoNumerico.TipoGotFocus.Selecionar
+        Me.txtFator.ForeColor = System.Drawing.Color.Navy
+        Me.txtFator.Formatacao = Controles.TextoNumerico.TipoFormatacao.Inteiro4
+        Me.txtFator.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtFator.Location = New System.Drawing.Point(416, 88)
+        Me.txtFator.MaxLength = 10
+        Me.txtFator.MostrarMensagem = True
+        Me.txtFator.Name = "txtFator"
+        Me.txtFator.Size = New System.Drawing.Size(56, 21)
+        Me.txtFator.TabIndex = 7
+        Me.txtFator.TabStop = False
+        Me.txtFator.Text = "12"
+        '
+        'lblFator
+        '
+        Me.lblFator.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.lblFator.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblFator.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblFator.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblFator.Location = New System.Drawing.Point(416, 72)
+        Me.lblFator.Name = "lblFator"
+        Me.lblFator.Size = New System.Drawing.Size(32, 16)
+        Me.lblFator.TabIndex = 195
+        Me.lblFator.Text = "Fator"
+        '
+        'lblUnCompra
+        '
+        Me.lblUnCompra.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.lblUnCompra.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblUnCompra.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblUnCompra.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblUnCompra.Location = New System.Drawing.Point(488, 72)
+        Me.lblUnCompra.Name = "lblUnCompra"
+        Me.lblUnCompra.Size = New System.Drawing.Size(64, 16)
+        Me.lblUnCompra.TabIndex = 196
+        Me.lblUnCompra.Text = "Un Compra"
+        '
+        'lblNomeProduto
+        '
+        Me.lblNomeProduto.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.lblNomeProduto.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblNomeProduto.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblNomeProduto.Location = New System.Drawing.Point(176, 24)
+        Me.lblNomeProduto.Name = "lblNomeProduto"
+        Me.lblNomeProduto.Size = New System.Drawing.Size(104, 12)
+        Me.lblNomeProduto.TabIndex = 190
+        Me.lblNomeProduto.Text = "Nome Produto"
+        Me.lblNomeProduto.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblCodigoProduto
+        '
+        Me.lblCodigoProduto.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.lblCodigoProduto.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblCodigoProduto.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblCodigoProduto.Location = New System.Drawing.Point(16, 24)
+        Me.lblCodigoProduto.Name = "lblCodigoProduto"
+        Me.lblCodigoProduto.Size = New System.Drawing.Size(64, 13)
+        Me.lblCodigoProduto.TabIndex = 189
+        Me.lblCodigoProduto.Text = "Código"
+        Me.lblCodigoProduto.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'txtPrecoCompra
+        '
+        Me.txtPrecoCompra.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtPrecoCompra.BackColor = System.Drawing.Color.White
+        Me.txtPrecoCompra.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtPrecoCompra.Enabled = False
+        Me.txtPrecoCompra.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtPrecoCompra.Foco = Controles.TextoNumerico.TipoGotFocus.Selecionar
+        Me.txtPrecoCompra.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtPrecoCompra.ForeColor = System.Drawing.Color.Navy
+        Me.txtPrecoCompra.Formatacao = Controles.TextoNumerico.TipoFormatacao.Inteiro4
+        Me.txtPrecoCompra.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtPrecoCompra.Location = New System.Drawing.Point(560, 88)
+        Me.txtPrecoCompra.MaxLength = 10
+        Me.txtPrecoCompra.MostrarMensagem = True
+        Me.txtPrecoCompra.Name = "txtPrecoCompra"
+        Me.txtPrecoCompra.Size = New System.Drawing.Size(72, 20)
+        Me.txtPrecoCompra.TabIndex = 9
+        Me.txtPrecoCompra.TabStop = False
+        Me.txtPrecoCompra.Text = "1.125,00"
+        '
+        'lblPrecoCompra
+        '
+        Me.lblPrecoCompra.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.lblPrecoCompra.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPrecoCompra.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblPrecoCompra.Location = New System.Drawing.Point(560, 72)
+        Me.lblPrecoCompra.Name = "lblPrecoCompra"
+        Me.lblPrecoCompra.Size = New System.Drawing.Size(76, 12)
+        Me.lblPrecoCompra.TabIndex = 188
+        Me.lblPrecoCompra.Text = "Custo Un."
+        Me.lblPrecoCompra.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'txtCodigoProduto
+        '
+        Me.txtCodigoProduto.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtCodigoProduto.BackColor = System.Drawing.Color.White
+        Me.txtCodigoProduto.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtCodigoProduto.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtCodigoProduto.Foco = Controles.TextoNumerico.TipoGotFocus.Selecionar
+        Me.txtCodigoProduto.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCodigoProduto.ForeColor = System.Drawing.Color.Navy
+        Me.txtCodigoProduto.Formatacao = Controles.TextoNumerico.TipoFormatacao.Inteiro13
+        Me.txtCodigoProduto.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtCodigoProduto.Location = New System.Drawing.Point(16, 40)
+        Me.txtCodigoProduto.MaxLength = 14
+        Me.txtCodigoProduto.MostrarMensagem = True
+        Me.txtCodigoProduto.Name = "txtCodigoProduto"
+        Me.txtCodigoProduto.Size = New System.Drawing.Size(144, 20)
+        Me.txtCodigoProduto.TabIndex = 0
+        Me.txtCodigoProduto.Text = "1564"
+        '
+        'GridColumn2
+        '
+        Me.GridColumn2.Caption = "X"
+        Me.GridColumn2.FieldName = "Marcar"
+        Me.GridColumn2.Name = "GridColumn2"
+        Me.GridColumn2.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn2.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn2.Visible = True
+        Me.GridColumn2.VisibleIndex = 0
+        Me.GridColumn2.Width = 52
+        '
+        'PanelControl2
+        '
+        Me.PanelControl2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PanelControl2.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.PanelControl2.Appearance.Options.UseBackColor = True
+        Me.PanelControl2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.PanelControl2.Controls.Add(Me.GroupBox2)
+        Me.PanelControl2.Controls.Add(Me.PictureBox1)
+        Me.PanelControl2.Controls.Add(Me.GridControl1)
+        Me.PanelControl2.Location = New System.Drawing.Point(10, 39)
+        Me.PanelControl2.Name = "PanelControl2"
+        Me.PanelControl2.Size = New System.Drawing.Size(999, 645)
+        Me.PanelControl2.TabIndex = 0
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.GroupBox4)
+        Me.GroupBox2.Controls.Add(Me.GroupBox3)
+        Me.GroupBox2.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.GroupBox2.Location = New System.Drawing.Point(11, 8)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(977, 160)
+        Me.GroupBox2.TabIndex = 0
+        Me.GroupBox2.TabStop = False
+        '
+        'GroupBox4
+        '
+        Me.GroupBox4.Controls.Add(Me.btnAdicionar)
+        Me.GroupBox4.Controls.Add(Me.Label5)
+        Me.GroupBox4.Controls.Add(Me.Label4)
+        Me.GroupBox4.Controls.Add(Me.chkProcessado)
+        Me.GroupBox4.Controls.Add(Me.lblUnCompra)
+        Me.GroupBox4.Controls.Add(Me.Label1)
+        Me.GroupBox4.Controls.Add(Me.lblNomeProduto)
+        Me.GroupBox4.Controls.Add(Me.lblCodigoProduto)
+        Me.GroupBox4.Controls.Add(Me.txtUnidadeVenda)
+        Me.GroupBox4.Controls.Add(Me.txtCodigoProduto)
+        Me.GroupBox4.Controls.Add(Me.lblFator)
+        Me.GroupBox4.Controls.Add(Me.txtQtdeTransferencia)
+        Me.GroupBox4.Controls.Add(Me.txtUnidadeCompra)
+        Me.GroupBox4.Controls.Add(Me.txtFator)
+        Me.GroupBox4.Controls.Add(Me.Label3)
+        Me.GroupBox4.Controls.Add(Me.txtPrecoCompra)
+        Me.GroupBox4.Controls.Add(Me.lblPrecoCompra)
+        Me.GroupBox4.Controls.Add(Me.txtNomeProduto)
+        Me.GroupBox4.Controls.Add(Me.txtGrupo)
+        Me.GroupBox4.Controls.Add(Me.txtSubgrupo)
+        Me.GroupBox4.Location = New System.Drawing.Point(208, 16)
+        Me.GroupBox4.Name = "GroupBox4"
+        Me.GroupBox4.Size = New System.Drawing.Size(752, 131)
+        Me.GroupBox4.TabIndex = 1
+        Me.GroupBox4.TabStop = False
+        Me.GroupBox4.Text = " Produto"
+        '
+        'btnAdicionar
+        '
+        Me.btnAdicionar.Appearance.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.btnAdicionar.Appearance.Options.UseForeColor = True
+        Me.btnAdicionar.Location = New System.Drawing.Point(648, 38)
+        Me.btnAdicionar.Name = "btnAdicionar"
+        Me.btnAdicionar.Size = New System.Drawing.Size(88, 23)
+        Me.btnAdicionar.TabIndex = 3
+        Me.btnAdicionar.Text = "Adicionar"
+        '
+        'Label5
+        '
+        Me.Label5.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.Label5.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label5.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label5.Location = New System.Drawing.Point(176, 72)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(80, 13)
+        Me.Label5.TabIndex = 465
+        Me.Label5.Text = "Subgrupo"
+        Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label4
+        '
+        Me.Label4.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.Label4.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label4.Location = New System.Drawing.Point(16, 72)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(80, 13)
+        Me.Label4.TabIndex = 464
+        Me.Label4.Text = "Grupo"
+        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'chkProcessado
+        '
+        Me.chkProcessado.Location = New System.Drawing.Point(649, 86)
+        Me.chkProcessado.Name = "chkProcessado"
+        Me.chkProcessado.Properties.Appearance.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.chkProcessado.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.chkProcessado.Properties.Appearance.Options.UseFont = True
+        Me.chkProcessado.Properties.Appearance.Options.UseForeColor = True
+        Me.chkProcessado.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.chkProcessado.Properties.Caption = "Processado"
+        Me.chkProcessado.Size = New System.Drawing.Size(88, 21)
+        Me.chkProcessado.TabIndex = 10
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.Label1.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label1.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Label1.Location = New System.Drawing.Point(336, 72)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(56, 16)
+        Me.Label1.TabIndex = 459
+        Me.Label1.Text = "Un Venda"
+        '
+        'txtUnidadeVenda
+        '
+        Me.txtUnidadeVenda.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtUnidadeVenda.BackColor = System.Drawing.Color.White
+        Me.txtUnidadeVenda.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtUnidadeVenda.Enabled = False
+        Me.txtUnidadeVenda.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtUnidadeVenda.Foco = Controles.TextoNumerico.TipoGotFocus.Selecionar
+        Me.txtUnidadeVenda.ForeColor = System.Drawing.Color.Navy
+        Me.txtUnidadeVenda.Formatacao = Controles.TextoNumerico.TipoFormatacao.Texto
+        Me.txtUnidadeVenda.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtUnidadeVenda.Location = New System.Drawing.Point(336, 88)
+        Me.txtUnidadeVenda.MaxLength = 4
+        Me.txtUnidadeVenda.MostrarMensagem = True
+        Me.txtUnidadeVenda.Name = "txtUnidadeVenda"
+        Me.txtUnidadeVenda.Size = New System.Drawing.Size(64, 21)
+        Me.txtUnidadeVenda.TabIndex = 6
+        Me.txtUnidadeVenda.TabStop = False
+        Me.txtUnidadeVenda.Text = "UN"
+        '
+        'txtQtdeTransferencia
+        '
+        Me.txtQtdeTransferencia.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtQtdeTransferencia.BackColor = System.Drawing.Color.White
+        Me.txtQtdeTransferencia.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtQtdeTransferencia.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtQtdeTransferencia.Foco = Controles.TextoNumerico.TipoGotFocus.Selecionar
+        Me.txtQtdeTransferencia.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtQtdeTransferencia.ForeColor = System.Drawing.Color.Navy
+        Me.txtQtdeTransferencia.Formatacao = Controles.TextoNumerico.TipoFormatacao.Inteiro4
+        Me.txtQtdeTransferencia.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtQtdeTransferencia.Location = New System.Drawing.Point(560, 40)
+        Me.txtQtdeTransferencia.MaxLength = 13
+        Me.txtQtdeTransferencia.MostrarMensagem = True
+        Me.txtQtdeTransferencia.Name = "txtQtdeTransferencia"
+        Me.txtQtdeTransferencia.Size = New System.Drawing.Size(72, 20)
+        Me.txtQtdeTransferencia.TabIndex = 2
+        Me.txtQtdeTransferencia.Text = "1564"
+        '
+        'Label3
+        '
+        Me.Label3.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.Label3.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label3.Location = New System.Drawing.Point(560, 24)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(88, 12)
+        Me.Label3.TabIndex = 463
+        Me.Label3.Text = "Qtde"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'txtNomeProduto
+        '
+        Me.txtNomeProduto.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtNomeProduto.BackColor = System.Drawing.Color.White
+        Me.txtNomeProduto.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtNomeProduto.Enabled = False
+        Me.txtNomeProduto.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtNomeProduto.Foco = Controles.TextoNumerico.TipoGotFocus.Selecionar
+        Me.txtNomeProduto.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtNomeProduto.ForeColor = System.Drawing.Color.Navy
+        Me.txtNomeProduto.Formatacao = Controles.TextoNumerico.TipoFormatacao.Texto
+        Me.txtNomeProduto.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtNomeProduto.Location = New System.Drawing.Point(176, 40)
+        Me.txtNomeProduto.MaxLength = 50
+        Me.txtNomeProduto.MostrarMensagem = True
+        Me.txtNomeProduto.Name = "txtNomeProduto"
+        Me.txtNomeProduto.Size = New System.Drawing.Size(368, 20)
+        Me.txtNomeProduto.TabIndex = 1
+        Me.txtNomeProduto.Text = "PRODUTO TESTE EMPRESA MODELO"
+        '
+        'txtGrupo
+        '
+        Me.txtGrupo.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtGrupo.BackColor = System.Drawing.Color.White
+        Me.txtGrupo.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtGrupo.Enabled = False
+        Me.txtGrupo.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtGrupo.Foco = Controles.TextoNumerico.TipoGotFocus.Selecionar
+        Me.txtGrupo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtGrupo.ForeColor = System.Drawing.Color.Navy
+        Me.txtGrupo.Formatacao = Controles.TextoNumerico.TipoFormatacao.Texto
+        Me.txtGrupo.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtGrupo.Location = New System.Drawing.Point(16, 88)
+        Me.txtGrupo.MaxLength = 50
+        Me.txtGrupo.MostrarMensagem = True
+        Me.txtGrupo.Name = "txtGrupo"
+        Me.txtGrupo.Size = New System.Drawing.Size(144, 20)
+        Me.txtGrupo.TabIndex = 4
+        '
+        'txtSubgrupo
+        '
+        Me.txtSubgrupo.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtSubgrupo.BackColor = System.Drawing.Color.White
+        Me.txtSubgrupo.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtSubgrupo.Enabled = False
+        Me.txtSubgrupo.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtSubgrupo.Foco = Controles.TextoNumerico.TipoGotFocus.Selecionar
+        Me.txtSubgrupo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtSubgrupo.ForeColor = System.Drawing.Color.Navy
+        Me.txtSubgrupo.Formatacao = Controles.TextoNumerico.TipoFormatacao.Texto
+        Me.txtSubgrupo.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtSubgrupo.Location = New System.Drawing.Point(176, 88)
+        Me.txtSubgrupo.MaxLength = 50
+        Me.txtSubgrupo.MostrarMensagem = True
+        Me.txtSubgrupo.Name = "txtSubgrupo"
+        Me.txtSubgrupo.Size = New System.Drawing.Size(144, 20)
+        Me.txtSubgrupo.TabIndex = 5
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Controls.Add(Me.cboOperacao)
+        Me.GroupBox3.Controls.Add(Me.txtData)
+        Me.GroupBox3.Controls.Add(Me.txtResponsavel)
+        Me.GroupBox3.Controls.Add(Me.txtCodigoInventario)
+        Me.GroupBox3.Controls.Add(Me.chkEncerrada)
+        Me.GroupBox3.Controls.Add(Me.Label9)
+        Me.GroupBox3.Controls.Add(Me.Label2)
+        Me.GroupBox3.Location = New System.Drawing.Point(16, 16)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(176, 131)
+        Me.GroupBox3.TabIndex = 0
+        Me.GroupBox3.TabStop = False
+        Me.GroupBox3.Text = " Data"
+        '
+        'cboOperacao
+        '
+        Me.cboOperacao.Location = New System.Drawing.Point(16, 88)
+        Me.cboOperacao.MenuManager = Me.bmrMenu
+        Me.cboOperacao.Name = "cboOperacao"
+        Me.cboOperacao.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.5!)
+        Me.cboOperacao.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.cboOperacao.Properties.Appearance.Options.UseFont = True
+        Me.cboOperacao.Properties.Appearance.Options.UseForeColor = True
+        Me.cboOperacao.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo, "", 11, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject1, "", Nothing, Nothing, True)})
+        Me.cboOperacao.Properties.ButtonsStyle = DevExpress.XtraEditors.Controls.BorderStyles.UltraFlat
+        Me.cboOperacao.Properties.Items.AddRange(New Object() {"Saída", "Perda"})
+        Me.cboOperacao.Size = New System.Drawing.Size(144, 20)
+        Me.cboOperacao.TabIndex = 1
+        '
+        'bmrMenu
+        '
+        Me.bmrMenu.AllowShowToolbarsPopup = False
+        Me.bmrMenu.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.barMenu})
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl1)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl2)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl3)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl4)
+        Me.bmrMenu.DockWindowTabFont = New System.Drawing.Font("Arial", 8.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bmrMenu.Form = Me
+        Me.bmrMenu.Images = Me.imlMenu
+        Me.bmrMenu.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnFim, Me.btnMenuOperacoes, Me.btnMenuGravar, Me.btMenuImpressos, Me.btnMenuExportar, Me.btnMenuCadastros, Me.btnMenuCadastroEstoque, Me.btnMenuCadastroComposicoes, Me.btnMenuCadastroProdutos, Me.btnMenuCadastroGrupoSubgrupo, Me.btnMenuExportarExcel, Me.btnMenuExportarHtml, Me.btnMenuImprimeProdutos, Me.btnMenuOperacoesSelecionarGrupos, Me.btnMenuOperacoesSelecionarSubgrupos, Me.btnMenuOperacoesSelecionarFornecedores, Me.btnMenuOperacoesSelecionarPeriodicidade, Me.btnMenuOperacoesCancelamento, Me.btnMenuOperacoesCancelamentoLinha, Me.btnMenuOperacoesCancelamentoTotal, Me.btnMenuCadastroLojas, Me.btnMenuExportarTXT})
+        Me.bmrMenu.LargeImages = Me.imlMenu
+        Me.bmrMenu.MaxItemId = 72
+        Me.bmrMenu.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageEdit1, Me.RepositoryItemTextEdit3})
+        Me.bmrMenu.ShowCloseButton = True
+        '
+        'barMenu
+        '
+        Me.barMenu.BarAppearance.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.barMenu.BarAppearance.Normal.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.barMenu.BarAppearance.Normal.Options.UseForeColor = True
+        Me.barMenu.BarItemHorzIndent = 8
+        Me.barMenu.BarItemVertIndent = 1
+        Me.barMenu.BarName = "Tools"
+        Me.barMenu.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Top
+        Me.barMenu.DockCol = 0
+        Me.barMenu.DockRow = 0
+        Me.barMenu.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.barMenu.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuOperacoes, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btMenuImpressos), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportar), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuCadastros), New DevExpress.XtraBars.LinkPersistInfo(Me.btnFim)})
+        Me.barMenu.OptionsBar.AllowQuickCustomization = False
+        Me.barMenu.OptionsBar.DrawDragBorder = False
+        Me.barMenu.OptionsBar.MultiLine = True
+        Me.barMenu.OptionsBar.UseWholeRow = True
+        Me.barMenu.Text = "Tools"
+        '
+        'btnMenuOperacoes
+        '
+        Me.btnMenuOperacoes.Caption = "&Operações"
+        Me.btnMenuOperacoes.Id = 35
+        Me.btnMenuOperacoes.ImageIndex = 1
+        Me.btnMenuOperacoes.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuGravar), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuOperacoesCancelamento)})
+        Me.btnMenuOperacoes.Name = "btnMenuOperacoes"
+        Me.btnMenuOperacoes.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'btnMenuGravar
+        '
+        Me.btnMenuGravar.Caption = "Gravar"
+        Me.btnMenuGravar.Id = 45
+        Me.btnMenuGravar.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F3)
+        Me.btnMenuGravar.Name = "btnMenuGravar"
+        '
+        'btnMenuOperacoesCancelamento
+        '
+        Me.btnMenuOperacoesCancelamento.Caption = "Cancelar"
+        Me.btnMenuOperacoesCancelamento.Id = 67
+        Me.btnMenuOperacoesCancelamento.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuOperacoesCancelamentoLinha), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuOperacoesCancelamentoTotal)})
+        Me.btnMenuOperacoesCancelamento.Name = "btnMenuOperacoesCancelamento"
+        '
+        'btnMenuOperacoesCancelamentoLinha
+        '
+        Me.btnMenuOperacoesCancelamentoLinha.Caption = "Produto Selecionado"
+        Me.btnMenuOperacoesCancelamentoLinha.Id = 68
+        Me.btnMenuOperacoesCancelamentoLinha.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F9)
+        Me.btnMenuOperacoesCancelamentoLinha.Name = "btnMenuOperacoesCancelamentoLinha"
+        '
+        'btnMenuOperacoesCancelamentoTotal
+        '
+        Me.btnMenuOperacoesCancelamentoTotal.Caption = "Operação Atual (Não Cancela Produtos Finalizados)"
+        Me.btnMenuOperacoesCancelamentoTotal.Id = 69
+        Me.btnMenuOperacoesCancelamentoTotal.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F8)
+        Me.btnMenuOperacoesCancelamentoTotal.Name = "btnMenuOperacoesCancelamentoTotal"
+        '
+        'btMenuImpressos
+        '
+        Me.btMenuImpressos.Caption = "&Imprimir"
+        Me.btMenuImpressos.Id = 46
+        Me.btMenuImpressos.ImageIndex = 4
+        Me.btMenuImpressos.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuImprimeProdutos)})
+        Me.btMenuImpressos.Name = "btMenuImpressos"
+        Me.btMenuImpressos.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'btnMenuImprimeProdutos
+        '
+        Me.btnMenuImprimeProdutos.Caption = "Produtos"
+        Me.btnMenuImprimeProdutos.Id = 57
+        Me.btnMenuImprimeProdutos.ImageIndex = 4
+        Me.btnMenuImprimeProdutos.Name = "btnMenuImprimeProdutos"
+        '
+        'btnMenuExportar
+        '
+        Me.btnMenuExportar.Caption = "&Exportar"
+        Me.btnMenuExportar.Id = 47
+        Me.btnMenuExportar.ImageIndex = 3
+        Me.btnMenuExportar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportarExcel), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportarHtml), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportarTXT)})
+        Me.btnMenuExportar.Name = "btnMenuExportar"
+        Me.btnMenuExportar.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'btnMenuExportarExcel
+        '
+        Me.btnMenuExportarExcel.Caption = "Excel"
+        Me.btnMenuExportarExcel.Id = 54
+        Me.btnMenuExportarExcel.Name = "btnMenuExportarExcel"
+        '
+        'btnMenuExportarHtml
+        '
+        Me.btnMenuExportarHtml.Caption = "Html"
+        Me.btnMenuExportarHtml.Id = 55
+        Me.btnMenuExportarHtml.Name = "btnMenuExportarHtml"
+        '
+        'btnMenuExportarTXT
+        '
+        Me.btnMenuExportarTXT.Caption = "Texto"
+        Me.btnMenuExportarTXT.Id = 71
+        Me.btnMenuExportarTXT.Name = "btnMenuExportarTXT"
+        '
+        'btnMenuCadastros
+        '
+        Me.btnMenuCadastros.Caption = "&Cadastros"
+        Me.btnMenuCadastros.Id = 48
+        Me.btnMenuCadastros.ImageIndex = 2
+        Me.btnMenuCadastros.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuCadastroLojas), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuCadastroEstoque), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuCadastroProdutos), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuCadastroComposicoes), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuCadastroGrupoSubgrupo)})
+        Me.btnMenuCadastros.Name = "btnMenuCadastros"
+        Me.btnMenuCadastros.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'btnMenuCadastroLojas
+        '
+        Me.btnMenuCadastroLojas.Caption = "Lojas"
+        Me.btnMenuCadastroLojas.Id = 70
+        Me.btnMenuCadastroLojas.Name = "btnMenuCadastroLojas"
+        '
+        'btnMenuCadastroEstoque
+        '
+        Me.btnMenuCadastroEstoque.Caption = "Estoque Auxiliar"
+        Me.btnMenuCadastroEstoque.Id = 50
+        Me.btnMenuCadastroEstoque.Name = "btnMenuCadastroEstoque"
+        '
+        'btnMenuCadastroProdutos
+        '
+        Me.btnMenuCadastroProdutos.Caption = "Produtos"
+        Me.btnMenuCadastroProdutos.Id = 52
+        Me.btnMenuCadastroProdutos.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys))
+        Me.btnMenuCadastroProdutos.Name = "btnMenuCadastroProdutos"
+        '
+        'btnMenuCadastroComposicoes
+        '
+        Me.btnMenuCadastroComposicoes.Caption = "Composições de Produtos"
+        Me.btnMenuCadastroComposicoes.Id = 51
+        Me.btnMenuCadastroComposicoes.Name = "btnMenuCadastroComposicoes"
+        '
+        'btnMenuCadastroGrupoSubgrupo
+        '
+        Me.btnMenuCadastroGrupoSubgrupo.Caption = "Grupos e Subgrupos"
+        Me.btnMenuCadastroGrupoSubgrupo.Id = 53
+        Me.btnMenuCadastroGrupoSubgrupo.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.G), System.Windows.Forms.Keys))
+        Me.btnMenuCadastroGrupoSubgrupo.Name = "btnMenuCadastroGrupoSubgrupo"
+        '
+        'btnFim
+        '
+        Me.btnFim.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.btnFim.Caption = "&Fim"
+        Me.btnFim.Id = 18
+        Me.btnFim.ImageIndex = 0
+        Me.btnFim.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.Escape)
+        Me.btnFim.Name = "btnFim"
+        Me.btnFim.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'BarDockControl1
+        '
+        Me.BarDockControl1.CausesValidation = False
+        Me.BarDockControl1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.BarDockControl1.Location = New System.Drawing.Point(0, 0)
+        Me.BarDockControl1.Size = New System.Drawing.Size(1018, 37)
+        '
+        'BarDockControl2
+        '
+        Me.BarDockControl2.CausesValidation = False
+        Me.BarDockControl2.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.BarDockControl2.Location = New System.Drawing.Point(0, 707)
+        Me.BarDockControl2.Size = New System.Drawing.Size(1018, 0)
+        '
+        'BarDockControl3
+        '
+        Me.BarDockControl3.CausesValidation = False
+        Me.BarDockControl3.Dock = System.Windows.Forms.DockStyle.Left
+        Me.BarDockControl3.Location = New System.Drawing.Point(0, 37)
+        Me.BarDockControl3.Size = New System.Drawing.Size(0, 670)
+        '
+        'BarDockControl4
+        '
+        Me.BarDockControl4.CausesValidation = False
+        Me.BarDockControl4.Dock = System.Windows.Forms.DockStyle.Right
+        Me.BarDockControl4.Location = New System.Drawing.Point(1018, 37)
+        Me.BarDockControl4.Size = New System.Drawing.Size(0, 670)
+        '
+        'imlMenu
+        '
+        Me.imlMenu.ImageStream = CType(resources.GetObject("imlMenu.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imlMenu.TransparentColor = System.Drawing.Color.Transparent
+        Me.imlMenu.Images.SetKeyName(0, "79.bmp")
+        Me.imlMenu.Images.SetKeyName(1, "PbMenuOperacoes.Image.png")
+        Me.imlMenu.Images.SetKeyName(2, "PwBtCadastros.Image.png")
+        Me.imlMenu.Images.SetKeyName(3, "PbMenuExportar.Image.gif")
+        Me.imlMenu.Images.SetKeyName(4, "PbMenuImpressos.Image.gif")
+        '
+        'btnMenuOperacoesSelecionarGrupos
+        '
+        Me.btnMenuOperacoesSelecionarGrupos.Caption = "Por Grupo"
+        Me.btnMenuOperacoesSelecionarGrupos.Id = 63
+        Me.btnMenuOperacoesSelecionarGrupos.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.U), System.Windows.Forms.Keys))
+        Me.btnMenuOperacoesSelecionarGrupos.Name = "btnMenuOperacoesSelecionarGrupos"
+        '
+        'btnMenuOperacoesSelecionarSubgrupos
+        '
+        Me.btnMenuOperacoesSelecionarSubgrupos.Caption = "Por Subgrupo"
+        Me.btnMenuOperacoesSelecionarSubgrupos.Id = 64
+        Me.btnMenuOperacoesSelecionarSubgrupos.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys))
+        Me.btnMenuOperacoesSelecionarSubgrupos.Name = "btnMenuOperacoesSelecionarSubgrupos"
+        '
+        'btnMenuOperacoesSelecionarFornecedores
+        '
+        Me.btnMenuOperacoesSelecionarFornecedores.Caption = "Por Fornecedor"
+        Me.btnMenuOperacoesSelecionarFornecedores.Id = 65
+        Me.btnMenuOperacoesSelecionarFornecedores.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F), System.Windows.Forms.Keys))
+        Me.btnMenuOperacoesSelecionarFornecedores.Name = "btnMenuOperacoesSelecionarFornecedores"
+        '
+        'btnMenuOperacoesSelecionarPeriodicidade
+        '
+        Me.btnMenuOperacoesSelecionarPeriodicidade.Caption = "Por Periodicidade"
+        Me.btnMenuOperacoesSelecionarPeriodicidade.Id = 66
+        Me.btnMenuOperacoesSelecionarPeriodicidade.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D), System.Windows.Forms.Keys))
+        Me.btnMenuOperacoesSelecionarPeriodicidade.Name = "btnMenuOperacoesSelecionarPeriodicidade"
+        '
+        'RepositoryItemImageEdit1
+        '
+        Me.RepositoryItemImageEdit1.AutoHeight = False
+        Me.RepositoryItemImageEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageEdit1.Name = "RepositoryItemImageEdit1"
+        '
+        'RepositoryItemTextEdit3
+        '
+        Me.RepositoryItemTextEdit3.AutoHeight = False
+        Me.RepositoryItemTextEdit3.Name = "RepositoryItemTextEdit3"
+        '
+        'txtData
+        '
+        Me.txtData.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtData.BackColor = System.Drawing.Color.White
+        Me.txtData.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtData.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtData.Foco = Controles.TextoNumerico.TipoGotFocus.Selecionar
+        Me.txtData.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtData.ForeColor = System.Drawing.Color.Navy
+        Me.txtData.Formatacao = Controles.TextoNumerico.TipoFormatacao.Data_BR
+        Me.txtData.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtData.Location = New System.Drawing.Point(16, 40)
+        Me.txtData.MaxLength = 13
+        Me.txtData.MostrarMensagem = True
+        Me.txtData.Name = "txtData"
+        Me.txtData.Size = New System.Drawing.Size(144, 20)
+        Me.txtData.TabIndex = 0
+        '
+        'txtResponsavel
+        '
+        Me.txtResponsavel.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtResponsavel.BackColor = System.Drawing.Color.White
+        Me.txtResponsavel.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtResponsavel.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtResponsavel.Foco = Controles.TextoNumerico.TipoGotFocus.Selecionar
+        Me.txtResponsavel.ForeColor = System.Drawing.Color.Navy
+        Me.txtResponsavel.Formatacao = Controles.TextoNumerico.TipoFormatacao.Inteiro4
+        Me.txtResponsavel.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtResponsavel.Location = New System.Drawing.Point(88, 40)
+        Me.txtResponsavel.MaxLength = 10
+        Me.txtResponsavel.MostrarMensagem = True
+        Me.txtResponsavel.Name = "txtResponsavel"
+        Me.txtResponsavel.ReadOnly = True
+        Me.txtResponsavel.Size = New System.Drawing.Size(40, 21)
+        Me.txtResponsavel.TabIndex = 472
+        Me.txtResponsavel.TabStop = False
+        Me.txtResponsavel.Text = "Operador"
+        Me.txtResponsavel.Visible = False
+        '
+        'txtCodigoInventario
+        '
+        Me.txtCodigoInventario.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtCodigoInventario.BackColor = System.Drawing.Color.White
+        Me.txtCodigoInventario.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Desabilitado
+        Me.txtCodigoInventario.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtCodigoInventario.Foco = Controles.TextoNumerico.TipoGotFocus.Selecionar
+        Me.txtCodigoInventario.ForeColor = System.Drawing.Color.Navy
+        Me.txtCodigoInventario.Formatacao = Controles.TextoNumerico.TipoFormatacao.Inteiro4
+        Me.txtCodigoInventario.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
+        Me.txtCodigoInventario.Location = New System.Drawing.Point(24, 40)
+        Me.txtCodigoInventario.MaxLength = 10
+        Me.txtCodigoInventario.MostrarMensagem = True
+        Me.txtCodigoInventario.Name = "txtCodigoInventario"
+        Me.txtCodigoInventario.ReadOnly = True
+        Me.txtCodigoInventario.Size = New System.Drawing.Size(40, 21)
+        Me.txtCodigoInventario.TabIndex = 470
+        Me.txtCodigoInventario.TabStop = False
+        Me.txtCodigoInventario.Text = "Nº Transf"
+        Me.txtCodigoInventario.Visible = False
+        '
+        'chkEncerrada
+        '
+        Me.chkEncerrada.Location = New System.Drawing.Point(64, 40)
+        Me.chkEncerrada.Name = "chkEncerrada"
+        Me.chkEncerrada.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.chkEncerrada.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.chkEncerrada.Properties.Appearance.Options.UseFont = True
+        Me.chkEncerrada.Properties.Appearance.Options.UseForeColor = True
+        Me.chkEncerrada.Properties.Caption = ""
+        Me.chkEncerrada.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Standard
+        Me.chkEncerrada.Size = New System.Drawing.Size(24, 22)
+        Me.chkEncerrada.TabIndex = 471
+        Me.chkEncerrada.Visible = False
+        '
+        'Label9
+        '
+        Me.Label9.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.Label9.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label9.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label9.Location = New System.Drawing.Point(16, 72)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(64, 14)
+        Me.Label9.TabIndex = 469
+        Me.Label9.Text = "Operação"
+        Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label2
+        '
+        Me.Label2.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.Label2.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label2.Location = New System.Drawing.Point(16, 24)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(40, 13)
+        Me.Label2.TabIndex = 461
+        Me.Label2.Text = "Data"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'dlfMenu
+        '
+        Me.dlfMenu.LookAndFeel.SkinName = "FcamaraMisterChefSkindefault"
+        '
+        'lblAguarde
+        '
+        Me.lblAguarde.Appearance.BackColor = System.Drawing.Color.LimeGreen
+        Me.lblAguarde.Appearance.BackColor2 = System.Drawing.Color.Green
+        Me.lblAguarde.Appearance.Font = New System.Drawing.Font("Arial", 16.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.lblAguarde.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        Me.lblAguarde.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblAguarde.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.lblAguarde.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.lblAguarde.Location = New System.Drawing.Point(261, 328)
+        Me.lblAguarde.Name = "lblAguarde"
+        Me.lblAguarde.Size = New System.Drawing.Size(496, 51)
+        Me.lblAguarde.TabIndex = 497
+        Me.lblAguarde.Text = "Por favor, aguarde a geração do Inventário " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Mensal para o SPED...."
+        Me.lblAguarde.Visible = False
+        '
+        'lblBarraRodape
+        '
+        Me.lblBarraRodape.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.lblBarraRodape.Appearance.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.lblBarraRodape.Appearance.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.lblBarraRodape.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.lblBarraRodape.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblBarraRodape.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.lblBarraRodape.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.lblBarraRodape.Location = New System.Drawing.Point(0, 690)
+        Me.lblBarraRodape.Name = "lblBarraRodape"
+        Me.lblBarraRodape.Size = New System.Drawing.Size(1018, 17)
+        Me.lblBarraRodape.TabIndex = 503
+        Me.lblBarraRodape.Text = "F2 -  Pesquisar (Produto)  |  F8 - Limpa Tela (Não cancela o que já está na lista " & _
+            "finalizado) | ESC - Limpa Produto Atual"
+        '
+        'FRM_Producao_Compostos
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(198, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(1018, 707)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.lblBarraRodape)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.lblAguarde)
+        Me.Controls.Add(Me.PanelControl2)
+        Me.Controls.Add(Me.BarDockControl3)
+        Me.Controls.Add(Me.BarDockControl4)
+        Me.Controls.Add(Me.BarDockControl2)
+        Me.Controls.Add(Me.BarDockControl1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FRM_Producao_Compostos"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Produção de Produtos Compostos e Processados"
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Calculadora, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Calendario.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Calendario, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.EditaTexto, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.EditaCalculadora, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl2.ResumeLayout(False)
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox4.ResumeLayout(False)
+        Me.GroupBox4.PerformLayout()
+        CType(Me.chkProcessado.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox3.PerformLayout()
+        CType(Me.cboOperacao.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemTextEdit3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkEncerrada.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class FRM_RelatorioComposicoes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,1761 @@
+Partial Class FRM_RelatorioComprasProdutosPedidoEntregue
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_RelatorioComprasProdutosPedidoEntregue))
+        Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.GridControl1 = New DevExpress.XtraGrid.GridControl()
+        Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.ColLoja = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColDataEntrega = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColPedido = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColNF = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColFornecedor = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColCodigo = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColProduto = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColQuantidade = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColUn = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColPreco = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColValor = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColCFOP = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColCST = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColAliquotaCMS = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColTributoICMS = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColBaseICMS = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColValorICMS = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColBaseICMSST = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColValorICMSST = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColValorFrete = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColValorSeguro = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColValorDesconto = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColValorAcrescimo = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColValorIPI = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColTotal = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColPlano1 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColPlano2 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemCalcEdit2 = New DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit()
+        Me.RepositoryItemLookUpEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit()
+        Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.StiOutlookBarInfosProdutos = New Stimulsoft.Controls.StiOutlookBar()
+        Me.OutlookPanelLojas = New Stimulsoft.Controls.StiOutlookPanel()
+        Me.btMarcarTodos = New Stimulsoft.Controls.StiButton()
+        Me.GridControlLojas = New DevExpress.XtraGrid.GridControl()
+        Me.GridView5 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn3 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn4 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn5 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn6 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemImageComboBox3 = New DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox()
+        Me.GridView6 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.OutlookPanelPeriodo = New Stimulsoft.Controls.StiOutlookPanel()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.ChkBonificados = New DevExpress.XtraEditors.CheckEdit()
+        Me.ChkDetalhado = New DevExpress.XtraEditors.CheckEdit()
+        Me.txtDataFim = New DevExpress.XtraEditors.DateEdit()
+        Me.txtDataInicio = New DevExpress.XtraEditors.DateEdit()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.btFiltrar = New Stimulsoft.Controls.StiButton()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lblAguarde = New DevExpress.XtraEditors.LabelControl()
+        Me.lblRodape = New DevExpress.XtraEditors.LabelControl()
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.barMenu = New DevExpress.XtraBars.Bar()
+        Me.btnMenuOperacoes = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuImprime = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportar = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuExportarExcel = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportarHtml = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportarTxt = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnFim = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarDockControl1 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl2 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl3 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl4 = New DevExpress.XtraBars.BarDockControl()
+        Me.btnOk = New DevExpress.XtraBars.BarButtonItem()
+        Me.RepositoryItemImageEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemImageEdit()
+        Me.RepositoryItemTextEdit3 = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl1.SuspendLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCalcEdit2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.StiOutlookBarInfosProdutos.SuspendLayout()
+        Me.OutlookPanelLojas.SuspendLayout()
+        CType(Me.GridControlLojas, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageComboBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView6, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.OutlookPanelPeriodo.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        CType(Me.ChkBonificados.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ChkDetalhado.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataFim.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataFim.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataInicio.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataInicio.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemTextEdit3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PanelControl1
+        '
+        Me.PanelControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PanelControl1.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.PanelControl1.Appearance.Options.UseBackColor = True
+        Me.PanelControl1.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.PanelControl1.Controls.Add(Me.PictureBox1)
+        Me.PanelControl1.Controls.Add(Me.GridControl1)
+        Me.PanelControl1.Location = New System.Drawing.Point(7, 38)
+        Me.PanelControl1.Name = "PanelControl1"
+        Me.PanelControl1.Size = New System.Drawing.Size(721, 643)
+        Me.PanelControl1.TabIndex = 0
+        Me.PanelControl1.TabStop = True
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(176, 128)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(285, 33)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox1.TabIndex = 445
+        Me.PictureBox1.TabStop = False
+        Me.PictureBox1.Visible = False
+        '
+        'GridControl1
+        '
+        Me.GridControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControl1.Location = New System.Drawing.Point(12, 8)
+        Me.GridControl1.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControl1.MainView = Me.GridView2
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCalcEdit2, Me.RepositoryItemLookUpEdit1})
+        Me.GridControl1.Size = New System.Drawing.Size(697, 627)
+        Me.GridControl1.TabIndex = 50
+        Me.GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView2, Me.GridView3})
+        '
+        'GridView2
+        '
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(154, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView2.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView2.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(59, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(156, Byte), Integer))
+        Me.GridView2.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseFont = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView2.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView2.Appearance.FocusedRow.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseFont = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseFont = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupFooter.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseFont = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.GroupPanel.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.GroupPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseFont = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView2.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView2.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.Options.UseFont = True
+        Me.GridView2.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(88, Byte), Integer), CType(CType(129, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView2.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView2.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Row.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.Row.Options.UseBackColor = True
+        Me.GridView2.Appearance.Row.Options.UseFont = True
+        Me.GridView2.Appearance.Row.Options.UseForeColor = True
+        Me.GridView2.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(69, Byte), Integer), CType(CType(126, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.GridView2.Appearance.SelectedRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseFont = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView2.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.GridView2.AppearancePrint.EvenRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.EvenRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.AppearancePrint.FilterPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.FilterPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.FooterPanel.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.FooterPanel.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.FooterPanel.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView2.AppearancePrint.GroupFooter.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.Font = New System.Drawing.Font("Arial", 9.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.GridView2.AppearancePrint.GroupFooter.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseFont = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.GroupFooter.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView2.AppearancePrint.GroupFooter.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridView2.AppearancePrint.GroupRow.BackColor = System.Drawing.Color.LightGray
+        Me.GridView2.AppearancePrint.GroupRow.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupRow.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.GroupRow.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridView2.AppearancePrint.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.GridView2.AppearancePrint.HeaderPanel.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.HeaderPanel.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Lines.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.Lines.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Lines.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.Lines.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Preview.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Preview.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Row.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Row.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Row.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.Row.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView2.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.ColLoja, Me.ColDataEntrega, Me.ColPedido, Me.ColNF, Me.ColFornecedor, Me.ColCodigo, Me.ColProduto, Me.ColQuantidade, Me.ColUn, Me.ColPreco, Me.ColValor, Me.ColCFOP, Me.ColCST, Me.ColAliquotaCMS, Me.ColTributoICMS, Me.ColBaseICMS, Me.ColValorICMS, Me.ColBaseICMSST, Me.ColValorICMSST, Me.ColValorFrete, Me.ColValorSeguro, Me.ColValorDesconto, Me.ColValorAcrescimo, Me.ColValorIPI, Me.ColTotal, Me.ColPlano1, Me.ColPlano2})
+        Me.GridView2.CustomizationFormBounds = New System.Drawing.Rectangle(806, 491, 208, 154)
+        Me.GridView2.GridControl = Me.GridControl1
+        Me.GridView2.GroupCount = 5
+        Me.GridView2.GroupPanelText = "Arraste a coluna aqui para agrupar."
+        Me.GridView2.GroupRowHeight = 0
+        Me.GridView2.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantidade", Me.ColQuantidade, "{0:n4}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor", Me.ColValor, "R$ {0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Base Calculo ICMS", Me.ColBaseICMS, "R$ {0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor ICMS", Me.ColValorICMS, "R$ {0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Base Calculo ICMS ST", Me.ColBaseICMSST, "R$ {0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor ICMS ST", Me.ColValorICMSST, "R$ {0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor Frete", Me.ColValorFrete, "R$ {0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor Seguro", Me.ColValorSeguro, "R$ {0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor Desconto", Me.ColValorDesconto, "R$ {0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor Acrescimo", Me.ColValorAcrescimo, "R$ {0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor IPI", Me.ColValorIPI, "R$ {0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor Total NF", Me.ColTotal, "R$ {0:n2}")})
+        Me.GridView2.Name = "GridView2"
+        Me.GridView2.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView2.OptionsNavigation.UseTabKey = False
+        Me.GridView2.OptionsPrint.EnableAppearanceEvenRow = True
+        Me.GridView2.OptionsPrint.PrintDetails = True
+        Me.GridView2.OptionsPrint.PrintFilterInfo = True
+        Me.GridView2.OptionsPrint.PrintHorzLines = False
+        Me.GridView2.OptionsPrint.PrintPreview = True
+        Me.GridView2.OptionsPrint.PrintVertLines = False
+        Me.GridView2.OptionsView.ColumnAutoWidth = False
+        Me.GridView2.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView2.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView2.OptionsView.ShowAutoFilterRow = True
+        Me.GridView2.OptionsView.ShowFooter = True
+        Me.GridView2.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView2.OptionsView.ShowIndicator = False
+        Me.GridView2.PaintStyleName = "MixedXP"
+        Me.GridView2.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColLoja, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColDataEntrega, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColPedido, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColNF, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColFornecedor, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColCodigo, DevExpress.Data.ColumnSortOrder.Ascending)})
+        '
+        'ColLoja
+        '
+        Me.ColLoja.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColLoja.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColLoja.AppearanceCell.Options.UseFont = True
+        Me.ColLoja.AppearanceCell.Options.UseForeColor = True
+        Me.ColLoja.AppearanceCell.Options.UseTextOptions = True
+        Me.ColLoja.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColLoja.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColLoja.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColLoja.AppearanceHeader.Options.UseFont = True
+        Me.ColLoja.AppearanceHeader.Options.UseForeColor = True
+        Me.ColLoja.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColLoja.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColLoja.Caption = "Loja"
+        Me.ColLoja.FieldName = "Loja"
+        Me.ColLoja.Name = "ColLoja"
+        Me.ColLoja.OptionsColumn.AllowEdit = False
+        Me.ColLoja.OptionsColumn.AllowFocus = False
+        Me.ColLoja.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColLoja.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColLoja.OptionsColumn.ReadOnly = True
+        Me.ColLoja.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        '
+        'ColDataEntrega
+        '
+        Me.ColDataEntrega.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColDataEntrega.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColDataEntrega.AppearanceCell.Options.UseFont = True
+        Me.ColDataEntrega.AppearanceCell.Options.UseForeColor = True
+        Me.ColDataEntrega.AppearanceCell.Options.UseTextOptions = True
+        Me.ColDataEntrega.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColDataEntrega.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColDataEntrega.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColDataEntrega.AppearanceHeader.Options.UseFont = True
+        Me.ColDataEntrega.AppearanceHeader.Options.UseForeColor = True
+        Me.ColDataEntrega.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColDataEntrega.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColDataEntrega.Caption = "Data"
+        Me.ColDataEntrega.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColDataEntrega.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColDataEntrega.FieldName = "Data Entrega"
+        Me.ColDataEntrega.Name = "ColDataEntrega"
+        Me.ColDataEntrega.OptionsColumn.AllowEdit = False
+        Me.ColDataEntrega.OptionsColumn.AllowFocus = False
+        Me.ColDataEntrega.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColDataEntrega.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColDataEntrega.OptionsColumn.ReadOnly = True
+        Me.ColDataEntrega.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColDataEntrega.Width = 138
+        '
+        'ColPedido
+        '
+        Me.ColPedido.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColPedido.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColPedido.AppearanceCell.Options.UseFont = True
+        Me.ColPedido.AppearanceCell.Options.UseForeColor = True
+        Me.ColPedido.AppearanceCell.Options.UseTextOptions = True
+        Me.ColPedido.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColPedido.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColPedido.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColPedido.AppearanceHeader.Options.UseFont = True
+        Me.ColPedido.AppearanceHeader.Options.UseForeColor = True
+        Me.ColPedido.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColPedido.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColPedido.Caption = "Pedido"
+        Me.ColPedido.FieldName = "Nº Pedido"
+        Me.ColPedido.Name = "ColPedido"
+        Me.ColPedido.OptionsColumn.AllowEdit = False
+        Me.ColPedido.OptionsColumn.AllowFocus = False
+        Me.ColPedido.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPedido.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPedido.OptionsColumn.ReadOnly = True
+        Me.ColPedido.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColPedido.Width = 181
+        '
+        'ColNF
+        '
+        Me.ColNF.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColNF.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColNF.AppearanceCell.Options.UseFont = True
+        Me.ColNF.AppearanceCell.Options.UseForeColor = True
+        Me.ColNF.AppearanceCell.Options.UseTextOptions = True
+        Me.ColNF.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColNF.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColNF.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColNF.AppearanceHeader.Options.UseFont = True
+        Me.ColNF.AppearanceHeader.Options.UseForeColor = True
+        Me.ColNF.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColNF.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColNF.Caption = "NF"
+        Me.ColNF.FieldName = "NF"
+        Me.ColNF.Name = "ColNF"
+        Me.ColNF.OptionsColumn.AllowEdit = False
+        Me.ColNF.OptionsColumn.AllowFocus = False
+        Me.ColNF.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColNF.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColNF.OptionsColumn.ReadOnly = True
+        Me.ColNF.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        '
+        'ColFornecedor
+        '
+        Me.ColFornecedor.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColFornecedor.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColFornecedor.AppearanceCell.Options.UseFont = True
+        Me.ColFornecedor.AppearanceCell.Options.UseForeColor = True
+        Me.ColFornecedor.AppearanceCell.Options.UseTextOptions = True
+        Me.ColFornecedor.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColFornecedor.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColFornecedor.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColFornecedor.AppearanceHeader.Options.UseFont = True
+        Me.ColFornecedor.AppearanceHeader.Options.UseForeColor = True
+        Me.ColFornecedor.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColFornecedor.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColFornecedor.Caption = "Fornecedor"
+        Me.ColFornecedor.FieldName = "Fornecedor"
+        Me.ColFornecedor.Name = "ColFornecedor"
+        Me.ColFornecedor.OptionsColumn.AllowEdit = False
+        Me.ColFornecedor.OptionsColumn.AllowFocus = False
+        Me.ColFornecedor.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColFornecedor.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColFornecedor.OptionsColumn.ReadOnly = True
+        Me.ColFornecedor.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        '
+        'ColCodigo
+        '
+        Me.ColCodigo.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColCodigo.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColCodigo.AppearanceCell.Options.UseFont = True
+        Me.ColCodigo.AppearanceCell.Options.UseForeColor = True
+        Me.ColCodigo.AppearanceCell.Options.UseTextOptions = True
+        Me.ColCodigo.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCodigo.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColCodigo.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColCodigo.AppearanceHeader.Options.UseFont = True
+        Me.ColCodigo.AppearanceHeader.Options.UseForeColor = True
+        Me.ColCodigo.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColCodigo.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCodigo.Caption = "Código"
+        Me.ColCodigo.FieldName = "Código Produto"
+        Me.ColCodigo.Name = "ColCodigo"
+        Me.ColCodigo.OptionsColumn.AllowEdit = False
+        Me.ColCodigo.OptionsColumn.AllowFocus = False
+        Me.ColCodigo.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCodigo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCodigo.OptionsColumn.ReadOnly = True
+        Me.ColCodigo.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColCodigo.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Código Produto", "Total Itens: {0:n0}")})
+        Me.ColCodigo.Visible = True
+        Me.ColCodigo.VisibleIndex = 0
+        Me.ColCodigo.Width = 120
+        '
+        'ColProduto
+        '
+        Me.ColProduto.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColProduto.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColProduto.AppearanceCell.Options.UseFont = True
+        Me.ColProduto.AppearanceCell.Options.UseForeColor = True
+        Me.ColProduto.AppearanceCell.Options.UseTextOptions = True
+        Me.ColProduto.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColProduto.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColProduto.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColProduto.AppearanceHeader.Options.UseFont = True
+        Me.ColProduto.AppearanceHeader.Options.UseForeColor = True
+        Me.ColProduto.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColProduto.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColProduto.Caption = "Produto"
+        Me.ColProduto.FieldName = "Nome Produto"
+        Me.ColProduto.Name = "ColProduto"
+        Me.ColProduto.OptionsColumn.AllowEdit = False
+        Me.ColProduto.OptionsColumn.AllowFocus = False
+        Me.ColProduto.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColProduto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColProduto.OptionsColumn.ReadOnly = True
+        Me.ColProduto.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColProduto.Visible = True
+        Me.ColProduto.VisibleIndex = 1
+        Me.ColProduto.Width = 247
+        '
+        'ColQuantidade
+        '
+        Me.ColQuantidade.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColQuantidade.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColQuantidade.AppearanceCell.Options.UseFont = True
+        Me.ColQuantidade.AppearanceCell.Options.UseForeColor = True
+        Me.ColQuantidade.AppearanceCell.Options.UseTextOptions = True
+        Me.ColQuantidade.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColQuantidade.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColQuantidade.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColQuantidade.AppearanceHeader.Options.UseFont = True
+        Me.ColQuantidade.AppearanceHeader.Options.UseForeColor = True
+        Me.ColQuantidade.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColQuantidade.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColQuantidade.Caption = "Quantidade"
+        Me.ColQuantidade.DisplayFormat.FormatString = "{0:n4}"
+        Me.ColQuantidade.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColQuantidade.FieldName = "Quantidade"
+        Me.ColQuantidade.Name = "ColQuantidade"
+        Me.ColQuantidade.OptionsColumn.AllowEdit = False
+        Me.ColQuantidade.OptionsColumn.AllowFocus = False
+        Me.ColQuantidade.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColQuantidade.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColQuantidade.OptionsColumn.ReadOnly = True
+        Me.ColQuantidade.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColQuantidade.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantidade", "{0:n4}")})
+        Me.ColQuantidade.Visible = True
+        Me.ColQuantidade.VisibleIndex = 2
+        Me.ColQuantidade.Width = 88
+        '
+        'ColUn
+        '
+        Me.ColUn.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColUn.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColUn.AppearanceCell.Options.UseFont = True
+        Me.ColUn.AppearanceCell.Options.UseForeColor = True
+        Me.ColUn.AppearanceCell.Options.UseTextOptions = True
+        Me.ColUn.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColUn.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColUn.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColUn.AppearanceHeader.Options.UseFont = True
+        Me.ColUn.AppearanceHeader.Options.UseForeColor = True
+        Me.ColUn.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColUn.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColUn.Caption = "Un"
+        Me.ColUn.FieldName = "Unidade Compra"
+        Me.ColUn.Name = "ColUn"
+        Me.ColUn.OptionsColumn.AllowEdit = False
+        Me.ColUn.OptionsColumn.AllowFocus = False
+        Me.ColUn.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColUn.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColUn.OptionsColumn.ReadOnly = True
+        Me.ColUn.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColUn.Visible = True
+        Me.ColUn.VisibleIndex = 3
+        Me.ColUn.Width = 60
+        '
+        'ColPreco
+        '
+        Me.ColPreco.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColPreco.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColPreco.AppearanceCell.Options.UseFont = True
+        Me.ColPreco.AppearanceCell.Options.UseForeColor = True
+        Me.ColPreco.AppearanceCell.Options.UseTextOptions = True
+        Me.ColPreco.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColPreco.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColPreco.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColPreco.AppearanceHeader.Options.UseFont = True
+        Me.ColPreco.AppearanceHeader.Options.UseForeColor = True
+        Me.ColPreco.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColPreco.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColPreco.Caption = "Preço"
+        Me.ColPreco.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColPreco.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColPreco.FieldName = "Preço"
+        Me.ColPreco.Name = "ColPreco"
+        Me.ColPreco.OptionsColumn.AllowEdit = False
+        Me.ColPreco.OptionsColumn.AllowFocus = False
+        Me.ColPreco.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPreco.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPreco.OptionsColumn.ReadOnly = True
+        Me.ColPreco.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColPreco.Visible = True
+        Me.ColPreco.VisibleIndex = 4
+        Me.ColPreco.Width = 89
+        '
+        'ColValor
+        '
+        Me.ColValor.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValor.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColValor.AppearanceCell.Options.UseFont = True
+        Me.ColValor.AppearanceCell.Options.UseForeColor = True
+        Me.ColValor.AppearanceCell.Options.UseTextOptions = True
+        Me.ColValor.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColValor.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValor.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColValor.AppearanceHeader.Options.UseFont = True
+        Me.ColValor.AppearanceHeader.Options.UseForeColor = True
+        Me.ColValor.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColValor.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColValor.Caption = "Total Produtos"
+        Me.ColValor.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColValor.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColValor.FieldName = "Valor"
+        Me.ColValor.Name = "ColValor"
+        Me.ColValor.OptionsColumn.AllowEdit = False
+        Me.ColValor.OptionsColumn.AllowFocus = False
+        Me.ColValor.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValor.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValor.OptionsColumn.ReadOnly = True
+        Me.ColValor.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColValor.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor", "R$ {0:n2}")})
+        Me.ColValor.Visible = True
+        Me.ColValor.VisibleIndex = 5
+        Me.ColValor.Width = 91
+        '
+        'ColCFOP
+        '
+        Me.ColCFOP.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColCFOP.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColCFOP.AppearanceCell.Options.UseFont = True
+        Me.ColCFOP.AppearanceCell.Options.UseForeColor = True
+        Me.ColCFOP.AppearanceCell.Options.UseTextOptions = True
+        Me.ColCFOP.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCFOP.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColCFOP.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColCFOP.AppearanceHeader.Options.UseFont = True
+        Me.ColCFOP.AppearanceHeader.Options.UseForeColor = True
+        Me.ColCFOP.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColCFOP.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCFOP.Caption = "CFOP"
+        Me.ColCFOP.FieldName = "CFOP"
+        Me.ColCFOP.Name = "ColCFOP"
+        Me.ColCFOP.OptionsColumn.AllowEdit = False
+        Me.ColCFOP.OptionsColumn.AllowFocus = False
+        Me.ColCFOP.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCFOP.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCFOP.OptionsColumn.ReadOnly = True
+        Me.ColCFOP.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColCFOP.Width = 88
+        '
+        'ColCST
+        '
+        Me.ColCST.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColCST.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColCST.AppearanceCell.Options.UseFont = True
+        Me.ColCST.AppearanceCell.Options.UseForeColor = True
+        Me.ColCST.AppearanceCell.Options.UseTextOptions = True
+        Me.ColCST.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCST.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColCST.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColCST.AppearanceHeader.Options.UseFont = True
+        Me.ColCST.AppearanceHeader.Options.UseForeColor = True
+        Me.ColCST.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColCST.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCST.Caption = "CST"
+        Me.ColCST.FieldName = "CST"
+        Me.ColCST.Name = "ColCST"
+        Me.ColCST.OptionsColumn.AllowEdit = False
+        Me.ColCST.OptionsColumn.AllowFocus = False
+        Me.ColCST.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCST.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCST.OptionsColumn.ReadOnly = True
+        Me.ColCST.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        '
+        'ColAliquotaCMS
+        '
+        Me.ColAliquotaCMS.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColAliquotaCMS.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColAliquotaCMS.AppearanceCell.Options.UseFont = True
+        Me.ColAliquotaCMS.AppearanceCell.Options.UseForeColor = True
+        Me.ColAliquotaCMS.AppearanceCell.Options.UseTextOptions = True
+        Me.ColAliquotaCMS.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColAliquotaCMS.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColAliquotaCMS.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColAliquotaCMS.AppearanceHeader.Options.UseFont = True
+        Me.ColAliquotaCMS.AppearanceHeader.Options.UseForeColor = True
+        Me.ColAliquotaCMS.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColAliquotaCMS.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColAliquotaCMS.Caption = "Alíquota ICMS"
+        Me.ColAliquotaCMS.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColAliquotaCMS.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColAliquotaCMS.FieldName = "Alíquota ICMS"
+        Me.ColAliquotaCMS.Name = "ColAliquotaCMS"
+        Me.ColAliquotaCMS.OptionsColumn.AllowEdit = False
+        Me.ColAliquotaCMS.OptionsColumn.AllowFocus = False
+        Me.ColAliquotaCMS.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColAliquotaCMS.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColAliquotaCMS.OptionsColumn.ReadOnly = True
+        Me.ColAliquotaCMS.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColAliquotaCMS.Width = 89
+        '
+        'ColTributoICMS
+        '
+        Me.ColTributoICMS.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColTributoICMS.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColTributoICMS.AppearanceCell.Options.UseFont = True
+        Me.ColTributoICMS.AppearanceCell.Options.UseForeColor = True
+        Me.ColTributoICMS.AppearanceCell.Options.UseTextOptions = True
+        Me.ColTributoICMS.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.ColTributoICMS.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColTributoICMS.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColTributoICMS.AppearanceHeader.Options.UseFont = True
+        Me.ColTributoICMS.AppearanceHeader.Options.UseForeColor = True
+        Me.ColTributoICMS.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColTributoICMS.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.ColTributoICMS.Caption = "Tributo"
+        Me.ColTributoICMS.FieldName = "Tributo ICMS"
+        Me.ColTributoICMS.Name = "ColTributoICMS"
+        Me.ColTributoICMS.OptionsColumn.AllowEdit = False
+        Me.ColTributoICMS.OptionsColumn.AllowFocus = False
+        Me.ColTributoICMS.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColTributoICMS.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColTributoICMS.OptionsColumn.ReadOnly = True
+        Me.ColTributoICMS.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColTributoICMS.Width = 102
+        '
+        'ColBaseICMS
+        '
+        Me.ColBaseICMS.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColBaseICMS.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColBaseICMS.AppearanceCell.Options.UseFont = True
+        Me.ColBaseICMS.AppearanceCell.Options.UseForeColor = True
+        Me.ColBaseICMS.AppearanceCell.Options.UseTextOptions = True
+        Me.ColBaseICMS.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColBaseICMS.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColBaseICMS.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColBaseICMS.AppearanceHeader.Options.UseFont = True
+        Me.ColBaseICMS.AppearanceHeader.Options.UseForeColor = True
+        Me.ColBaseICMS.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColBaseICMS.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColBaseICMS.Caption = "Base ICMS"
+        Me.ColBaseICMS.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColBaseICMS.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColBaseICMS.FieldName = "Base Calculo ICMS"
+        Me.ColBaseICMS.Name = "ColBaseICMS"
+        Me.ColBaseICMS.OptionsColumn.AllowEdit = False
+        Me.ColBaseICMS.OptionsColumn.AllowFocus = False
+        Me.ColBaseICMS.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColBaseICMS.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColBaseICMS.OptionsColumn.ReadOnly = True
+        Me.ColBaseICMS.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColBaseICMS.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Base Calculo ICMS", "R$ {0:n2}")})
+        Me.ColBaseICMS.Width = 123
+        '
+        'ColValorICMS
+        '
+        Me.ColValorICMS.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorICMS.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorICMS.AppearanceCell.Options.UseFont = True
+        Me.ColValorICMS.AppearanceCell.Options.UseForeColor = True
+        Me.ColValorICMS.AppearanceCell.Options.UseTextOptions = True
+        Me.ColValorICMS.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColValorICMS.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorICMS.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorICMS.AppearanceHeader.Options.UseFont = True
+        Me.ColValorICMS.AppearanceHeader.Options.UseForeColor = True
+        Me.ColValorICMS.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColValorICMS.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColValorICMS.Caption = "ICMS"
+        Me.ColValorICMS.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColValorICMS.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColValorICMS.FieldName = "Valor ICMS"
+        Me.ColValorICMS.Name = "ColValorICMS"
+        Me.ColValorICMS.OptionsColumn.AllowEdit = False
+        Me.ColValorICMS.OptionsColumn.AllowFocus = False
+        Me.ColValorICMS.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorICMS.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorICMS.OptionsColumn.ReadOnly = True
+        Me.ColValorICMS.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColValorICMS.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor ICMS", "R$ {0:n2}")})
+        '
+        'ColBaseICMSST
+        '
+        Me.ColBaseICMSST.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColBaseICMSST.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColBaseICMSST.AppearanceCell.Options.UseFont = True
+        Me.ColBaseICMSST.AppearanceCell.Options.UseForeColor = True
+        Me.ColBaseICMSST.AppearanceCell.Options.UseTextOptions = True
+        Me.ColBaseICMSST.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColBaseICMSST.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColBaseICMSST.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColBaseICMSST.AppearanceHeader.Options.UseFont = True
+        Me.ColBaseICMSST.AppearanceHeader.Options.UseForeColor = True
+        Me.ColBaseICMSST.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColBaseICMSST.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColBaseICMSST.Caption = "Base ICMS ST"
+        Me.ColBaseICMSST.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColBaseICMSST.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColBaseICMSST.FieldName = "Base Calculo ICMS ST"
+        Me.ColBaseICMSST.Name = "ColBaseICMSST"
+        Me.ColBaseICMSST.OptionsColumn.AllowEdit = False
+        Me.ColBaseICMSST.OptionsColumn.AllowFocus = False
+        Me.ColBaseICMSST.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColBaseICMSST.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColBaseICMSST.OptionsColumn.ReadOnly = True
+        Me.ColBaseICMSST.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColBaseICMSST.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Base Calculo ICMS ST", "R$ {0:n2}")})
+        Me.ColBaseICMSST.Width = 116
+        '
+        'ColValorICMSST
+        '
+        Me.ColValorICMSST.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorICMSST.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorICMSST.AppearanceCell.Options.UseFont = True
+        Me.ColValorICMSST.AppearanceCell.Options.UseForeColor = True
+        Me.ColValorICMSST.AppearanceCell.Options.UseTextOptions = True
+        Me.ColValorICMSST.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColValorICMSST.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorICMSST.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorICMSST.AppearanceHeader.Options.UseFont = True
+        Me.ColValorICMSST.AppearanceHeader.Options.UseForeColor = True
+        Me.ColValorICMSST.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColValorICMSST.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColValorICMSST.Caption = "ICMS ST"
+        Me.ColValorICMSST.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColValorICMSST.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColValorICMSST.FieldName = "Valor ICMS ST"
+        Me.ColValorICMSST.Name = "ColValorICMSST"
+        Me.ColValorICMSST.OptionsColumn.AllowEdit = False
+        Me.ColValorICMSST.OptionsColumn.AllowFocus = False
+        Me.ColValorICMSST.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorICMSST.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorICMSST.OptionsColumn.ReadOnly = True
+        Me.ColValorICMSST.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColValorICMSST.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor ICMS ST", "R$ {0:n2}")})
+        Me.ColValorICMSST.Width = 96
+        '
+        'ColValorFrete
+        '
+        Me.ColValorFrete.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorFrete.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorFrete.AppearanceCell.Options.UseFont = True
+        Me.ColValorFrete.AppearanceCell.Options.UseForeColor = True
+        Me.ColValorFrete.AppearanceCell.Options.UseTextOptions = True
+        Me.ColValorFrete.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColValorFrete.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorFrete.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorFrete.AppearanceHeader.Options.UseFont = True
+        Me.ColValorFrete.AppearanceHeader.Options.UseForeColor = True
+        Me.ColValorFrete.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColValorFrete.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColValorFrete.Caption = "Frete"
+        Me.ColValorFrete.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColValorFrete.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColValorFrete.FieldName = "Valor Frete"
+        Me.ColValorFrete.Name = "ColValorFrete"
+        Me.ColValorFrete.OptionsColumn.AllowEdit = False
+        Me.ColValorFrete.OptionsColumn.AllowFocus = False
+        Me.ColValorFrete.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorFrete.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorFrete.OptionsColumn.ReadOnly = True
+        Me.ColValorFrete.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColValorFrete.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor Frete", "R$ {0:n2}")})
+        '
+        'ColValorSeguro
+        '
+        Me.ColValorSeguro.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorSeguro.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorSeguro.AppearanceCell.Options.UseFont = True
+        Me.ColValorSeguro.AppearanceCell.Options.UseForeColor = True
+        Me.ColValorSeguro.AppearanceCell.Options.UseTextOptions = True
+        Me.ColValorSeguro.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColValorSeguro.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorSeguro.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorSeguro.AppearanceHeader.Options.UseFont = True
+        Me.ColValorSeguro.AppearanceHeader.Options.UseForeColor = True
+        Me.ColValorSeguro.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColValorSeguro.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColValorSeguro.Caption = "Seguro"
+        Me.ColValorSeguro.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColValorSeguro.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColValorSeguro.FieldName = "Valor Seguro"
+        Me.ColValorSeguro.Name = "ColValorSeguro"
+        Me.ColValorSeguro.OptionsColumn.AllowEdit = False
+        Me.ColValorSeguro.OptionsColumn.AllowFocus = False
+        Me.ColValorSeguro.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorSeguro.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorSeguro.OptionsColumn.ReadOnly = True
+        Me.ColValorSeguro.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColValorSeguro.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor Seguro", "R$ {0:n2}")})
+        '
+        'ColValorDesconto
+        '
+        Me.ColValorDesconto.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorDesconto.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorDesconto.AppearanceCell.Options.UseFont = True
+        Me.ColValorDesconto.AppearanceCell.Options.UseForeColor = True
+        Me.ColValorDesconto.AppearanceCell.Options.UseTextOptions = True
+        Me.ColValorDesconto.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColValorDesconto.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorDesconto.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorDesconto.AppearanceHeader.Options.UseFont = True
+        Me.ColValorDesconto.AppearanceHeader.Options.UseForeColor = True
+        Me.ColValorDesconto.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColValorDesconto.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColValorDesconto.Caption = "Desconto"
+        Me.ColValorDesconto.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColValorDesconto.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColValorDesconto.FieldName = "Valor Desconto"
+        Me.ColValorDesconto.Name = "ColValorDesconto"
+        Me.ColValorDesconto.OptionsColumn.AllowEdit = False
+        Me.ColValorDesconto.OptionsColumn.AllowFocus = False
+        Me.ColValorDesconto.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorDesconto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorDesconto.OptionsColumn.ReadOnly = True
+        Me.ColValorDesconto.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColValorDesconto.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor Desconto", "R$ {0:n2}")})
+        '
+        'ColValorAcrescimo
+        '
+        Me.ColValorAcrescimo.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorAcrescimo.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorAcrescimo.AppearanceCell.Options.UseFont = True
+        Me.ColValorAcrescimo.AppearanceCell.Options.UseForeColor = True
+        Me.ColValorAcrescimo.AppearanceCell.Options.UseTextOptions = True
+        Me.ColValorAcrescimo.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColValorAcrescimo.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorAcrescimo.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorAcrescimo.AppearanceHeader.Options.UseFont = True
+        Me.ColValorAcrescimo.AppearanceHeader.Options.UseForeColor = True
+        Me.ColValorAcrescimo.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColValorAcrescimo.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColValorAcrescimo.Caption = "Acrescimo "
+        Me.ColValorAcrescimo.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColValorAcrescimo.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColValorAcrescimo.FieldName = "Valor Acrescimo"
+        Me.ColValorAcrescimo.Name = "ColValorAcrescimo"
+        Me.ColValorAcrescimo.OptionsColumn.AllowEdit = False
+        Me.ColValorAcrescimo.OptionsColumn.AllowFocus = False
+        Me.ColValorAcrescimo.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorAcrescimo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorAcrescimo.OptionsColumn.ReadOnly = True
+        Me.ColValorAcrescimo.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColValorAcrescimo.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor Acrescimo", "R$ {0:n2}")})
+        '
+        'ColValorIPI
+        '
+        Me.ColValorIPI.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorIPI.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorIPI.AppearanceCell.Options.UseFont = True
+        Me.ColValorIPI.AppearanceCell.Options.UseForeColor = True
+        Me.ColValorIPI.AppearanceCell.Options.UseTextOptions = True
+        Me.ColValorIPI.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColValorIPI.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColValorIPI.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColValorIPI.AppearanceHeader.Options.UseFont = True
+        Me.ColValorIPI.AppearanceHeader.Options.UseForeColor = True
+        Me.ColValorIPI.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColValorIPI.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColValorIPI.Caption = "IPI"
+        Me.ColValorIPI.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColValorIPI.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColValorIPI.FieldName = "Valor IPI"
+        Me.ColValorIPI.Name = "ColValorIPI"
+        Me.ColValorIPI.OptionsColumn.AllowEdit = False
+        Me.ColValorIPI.OptionsColumn.AllowFocus = False
+        Me.ColValorIPI.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorIPI.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColValorIPI.OptionsColumn.ReadOnly = True
+        Me.ColValorIPI.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColValorIPI.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor IPI", "R$ {0:n2}")})
+        Me.ColValorIPI.Width = 82
+        '
+        'ColTotal
+        '
+        Me.ColTotal.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColTotal.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColTotal.AppearanceCell.Options.UseFont = True
+        Me.ColTotal.AppearanceCell.Options.UseForeColor = True
+        Me.ColTotal.AppearanceCell.Options.UseTextOptions = True
+        Me.ColTotal.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColTotal.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ColTotal.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColTotal.AppearanceHeader.Options.UseFont = True
+        Me.ColTotal.AppearanceHeader.Options.UseForeColor = True
+        Me.ColTotal.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColTotal.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColTotal.Caption = "Total NF"
+        Me.ColTotal.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColTotal.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColTotal.FieldName = "Valor Total NF"
+        Me.ColTotal.Name = "ColTotal"
+        Me.ColTotal.OptionsColumn.AllowEdit = False
+        Me.ColTotal.OptionsColumn.AllowFocus = False
+        Me.ColTotal.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColTotal.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColTotal.OptionsColumn.ReadOnly = True
+        Me.ColTotal.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColTotal.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor Total NF", "R$ {0:n2}")})
+        '
+        'ColPlano1
+        '
+        Me.ColPlano1.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColPlano1.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColPlano1.AppearanceCell.Options.UseFont = True
+        Me.ColPlano1.AppearanceCell.Options.UseForeColor = True
+        Me.ColPlano1.AppearanceCell.Options.UseTextOptions = True
+        Me.ColPlano1.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColPlano1.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColPlano1.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColPlano1.AppearanceHeader.Options.UseFont = True
+        Me.ColPlano1.AppearanceHeader.Options.UseForeColor = True
+        Me.ColPlano1.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColPlano1.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColPlano1.Caption = "Plano1"
+        Me.ColPlano1.FieldName = "Plano de Contas"
+        Me.ColPlano1.Name = "ColPlano1"
+        Me.ColPlano1.OptionsColumn.AllowEdit = False
+        Me.ColPlano1.OptionsColumn.AllowFocus = False
+        Me.ColPlano1.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPlano1.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPlano1.OptionsColumn.ReadOnly = True
+        Me.ColPlano1.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        '
+        'ColPlano2
+        '
+        Me.ColPlano2.AppearanceCell.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColPlano2.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColPlano2.AppearanceCell.Options.UseFont = True
+        Me.ColPlano2.AppearanceCell.Options.UseForeColor = True
+        Me.ColPlano2.AppearanceCell.Options.UseTextOptions = True
+        Me.ColPlano2.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColPlano2.AppearanceHeader.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.ColPlano2.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColPlano2.AppearanceHeader.Options.UseFont = True
+        Me.ColPlano2.AppearanceHeader.Options.UseForeColor = True
+        Me.ColPlano2.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColPlano2.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColPlano2.Caption = "Plano2"
+        Me.ColPlano2.FieldName = "Plano de Contas2"
+        Me.ColPlano2.Name = "ColPlano2"
+        Me.ColPlano2.OptionsColumn.AllowEdit = False
+        Me.ColPlano2.OptionsColumn.AllowFocus = False
+        Me.ColPlano2.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPlano2.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPlano2.OptionsColumn.ReadOnly = True
+        Me.ColPlano2.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        '
+        'RepositoryItemCalcEdit2
+        '
+        Me.RepositoryItemCalcEdit2.AutoHeight = False
+        Me.RepositoryItemCalcEdit2.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemCalcEdit2.Name = "RepositoryItemCalcEdit2"
+        '
+        'RepositoryItemLookUpEdit1
+        '
+        Me.RepositoryItemLookUpEdit1.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.RepositoryItemLookUpEdit1.Appearance.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.Appearance.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.Appearance.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AutoHeight = False
+        Me.RepositoryItemLookUpEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemLookUpEdit1.CaseSensitiveSearch = True
+        Me.RepositoryItemLookUpEdit1.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.RepositoryItemLookUpEdit1.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Código Conta", "Código", 10, DevExpress.Utils.FormatType.None, "", False, DevExpress.Utils.HorzAlignment.[Default]), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Nome Conta", "Conta", 25, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.[Default], DevExpress.Data.ColumnSortOrder.Ascending)})
+        Me.RepositoryItemLookUpEdit1.Name = "RepositoryItemLookUpEdit1"
+        Me.RepositoryItemLookUpEdit1.NullText = ""
+        Me.RepositoryItemLookUpEdit1.PopupBorderStyle = DevExpress.XtraEditors.Controls.PopupBorderStyles.Flat
+        Me.RepositoryItemLookUpEdit1.ValidateOnEnterKey = True
+        '
+        'GridView3
+        '
+        Me.GridView3.GridControl = Me.GridControl1
+        Me.GridView3.Name = "GridView3"
+        '
+        'StiOutlookBarInfosProdutos
+        '
+        Me.StiOutlookBarInfosProdutos.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.StiOutlookBarInfosProdutos.AutoScroll = True
+        Me.StiOutlookBarInfosProdutos.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.StiOutlookBarInfosProdutos.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.StiOutlookBarInfosProdutos.Controls.Add(Me.OutlookPanelLojas)
+        Me.StiOutlookBarInfosProdutos.Controls.Add(Me.OutlookPanelPeriodo)
+        Me.StiOutlookBarInfosProdutos.Location = New System.Drawing.Point(737, 38)
+        Me.StiOutlookBarInfosProdutos.Name = "StiOutlookBarInfosProdutos"
+        Me.StiOutlookBarInfosProdutos.Size = New System.Drawing.Size(272, 643)
+        Me.StiOutlookBarInfosProdutos.TabIndex = 441
+        '
+        'OutlookPanelLojas
+        '
+        Me.OutlookPanelLojas.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.OutlookPanelLojas.Collapsed = True
+        Me.OutlookPanelLojas.Controls.Add(Me.btMarcarTodos)
+        Me.OutlookPanelLojas.Controls.Add(Me.GridControlLojas)
+        Me.OutlookPanelLojas.Location = New System.Drawing.Point(0, 168)
+        Me.OutlookPanelLojas.Name = "OutlookPanelLojas"
+        Me.OutlookPanelLojas.Padding = New System.Windows.Forms.Padding(2, 22, 2, 2)
+        Me.OutlookPanelLojas.Size = New System.Drawing.Size(270, 1160)
+        Me.OutlookPanelLojas.TabIndex = 2
+        Me.OutlookPanelLojas.Text = "Lojas"
+        '
+        'btMarcarTodos
+        '
+        Me.btMarcarTodos.BackColor = System.Drawing.Color.Transparent
+        Me.btMarcarTodos.Image = Nothing
+        Me.btMarcarTodos.Location = New System.Drawing.Point(150, 28)
+        Me.btMarcarTodos.Name = "btMarcarTodos"
+        Me.btMarcarTodos.Size = New System.Drawing.Size(112, 22)
+        Me.btMarcarTodos.TabIndex = 0
+        Me.btMarcarTodos.Text = "Marca Todas"
+        Me.btMarcarTodos.UseVisualStyleBackColor = False
+        '
+        'GridControlLojas
+        '
+        Me.GridControlLojas.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControlLojas.Location = New System.Drawing.Point(8, 56)
+        Me.GridControlLojas.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControlLojas.MainView = Me.GridView5
+        Me.GridControlLojas.Name = "GridControlLojas"
+        Me.GridControlLojas.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageComboBox3})
+        Me.GridControlLojas.Size = New System.Drawing.Size(254, 1088)
+        Me.GridControlLojas.TabIndex = 1
+        Me.GridControlLojas.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView5, Me.GridView6})
+        '
+        'GridView5
+        '
+        Me.GridView5.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(154, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView5.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView5.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView5.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView5.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(59, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(156, Byte), Integer))
+        Me.GridView5.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView5.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView5.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView5.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView5.Appearance.GroupPanel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridView5.Appearance.GroupRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView5.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.GridView5.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView5.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView5.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.OddRow.Options.UseFont = True
+        Me.GridView5.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView5.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(88, Byte), Integer), CType(CType(129, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView5.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView5.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView5.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.Row.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridView5.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.Row.Options.UseBackColor = True
+        Me.GridView5.Appearance.Row.Options.UseFont = True
+        Me.GridView5.Appearance.Row.Options.UseForeColor = True
+        Me.GridView5.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView5.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(69, Byte), Integer), CType(CType(126, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.GridView5.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView5.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView5.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView5.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn2, Me.GridColumn3, Me.GridColumn4, Me.GridColumn5, Me.GridColumn6})
+        Me.GridView5.CustomizationFormBounds = New System.Drawing.Rectangle(592, 337, 208, 154)
+        Me.GridView5.GridControl = Me.GridControlLojas
+        Me.GridView5.GroupCount = 2
+        Me.GridView5.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.Hidden
+        Me.GridView5.GroupPanelText = "Arraste a coluna para agrupar"
+        Me.GridView5.GroupRowHeight = 0
+        Me.GridView5.Name = "GridView5"
+        Me.GridView5.OptionsBehavior.AllowIncrementalSearch = True
+        Me.GridView5.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView5.OptionsNavigation.UseTabKey = False
+        Me.GridView5.OptionsPrint.PrintDetails = True
+        Me.GridView5.OptionsPrint.PrintFilterInfo = True
+        Me.GridView5.OptionsPrint.PrintPreview = True
+        Me.GridView5.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView5.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView5.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView5.OptionsView.ShowIndicator = False
+        Me.GridView5.PaintStyleName = "Style3D"
+        Me.GridView5.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn6, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn5, DevExpress.Data.ColumnSortOrder.Ascending)})
+        '
+        'GridColumn2
+        '
+        Me.GridColumn2.Caption = "X"
+        Me.GridColumn2.FieldName = "Marcar"
+        Me.GridColumn2.Name = "GridColumn2"
+        Me.GridColumn2.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn2.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn2.Visible = True
+        Me.GridColumn2.VisibleIndex = 0
+        Me.GridColumn2.Width = 105
+        '
+        'GridColumn3
+        '
+        Me.GridColumn3.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn3.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn3.Caption = "Cód."
+        Me.GridColumn3.FieldName = "Código Loja"
+        Me.GridColumn3.Name = "GridColumn3"
+        Me.GridColumn3.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn3.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn3.OptionsColumn.ReadOnly = True
+        Me.GridColumn3.Visible = True
+        Me.GridColumn3.VisibleIndex = 1
+        Me.GridColumn3.Width = 225
+        '
+        'GridColumn4
+        '
+        Me.GridColumn4.Caption = "Loja"
+        Me.GridColumn4.FieldName = "Nome Loja"
+        Me.GridColumn4.Name = "GridColumn4"
+        Me.GridColumn4.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn4.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn4.OptionsColumn.ReadOnly = True
+        Me.GridColumn4.Visible = True
+        Me.GridColumn4.VisibleIndex = 2
+        Me.GridColumn4.Width = 513
+        '
+        'GridColumn5
+        '
+        Me.GridColumn5.Caption = "Cidade"
+        Me.GridColumn5.FieldName = "Cidade"
+        Me.GridColumn5.Name = "GridColumn5"
+        Me.GridColumn5.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn5.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn5.OptionsColumn.ReadOnly = True
+        Me.GridColumn5.Width = 55
+        '
+        'GridColumn6
+        '
+        Me.GridColumn6.Caption = "UF"
+        Me.GridColumn6.FieldName = "Estado"
+        Me.GridColumn6.Name = "GridColumn6"
+        Me.GridColumn6.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn6.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn6.OptionsColumn.ReadOnly = True
+        Me.GridColumn6.Width = 24
+        '
+        'RepositoryItemImageComboBox3
+        '
+        Me.RepositoryItemImageComboBox3.AutoHeight = False
+        Me.RepositoryItemImageComboBox3.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageComboBox3.Items.AddRange(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() {New DevExpress.XtraEditors.Controls.ImageComboBoxItem("", True, 1)})
+        Me.RepositoryItemImageComboBox3.Name = "RepositoryItemImageComboBox3"
+        '
+        'GridView6
+        '
+        Me.GridView6.GridControl = Me.GridControlLojas
+        Me.GridView6.Name = "GridView6"
+        '
+        'OutlookPanelPeriodo
+        '
+        Me.OutlookPanelPeriodo.Collapsed = True
+        Me.OutlookPanelPeriodo.Controls.Add(Me.GroupBox1)
+        Me.OutlookPanelPeriodo.Controls.Add(Me.txtDataFim)
+        Me.OutlookPanelPeriodo.Controls.Add(Me.txtDataInicio)
+        Me.OutlookPanelPeriodo.Controls.Add(Me.Label2)
+        Me.OutlookPanelPeriodo.Controls.Add(Me.btFiltrar)
+        Me.OutlookPanelPeriodo.Controls.Add(Me.Label1)
+        Me.OutlookPanelPeriodo.Dock = System.Windows.Forms.DockStyle.Top
+        Me.OutlookPanelPeriodo.Location = New System.Drawing.Point(0, 0)
+        Me.OutlookPanelPeriodo.Name = "OutlookPanelPeriodo"
+        Me.OutlookPanelPeriodo.Padding = New System.Windows.Forms.Padding(2, 22, 2, 2)
+        Me.OutlookPanelPeriodo.Size = New System.Drawing.Size(270, 170)
+        Me.OutlookPanelPeriodo.TabIndex = 0
+        Me.OutlookPanelPeriodo.Text = "Periodo"
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.GroupBox1.Controls.Add(Me.ChkBonificados)
+        Me.GroupBox1.Controls.Add(Me.ChkDetalhado)
+        Me.GroupBox1.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox1.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.GroupBox1.Location = New System.Drawing.Point(8, 80)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(252, 80)
+        Me.GroupBox1.TabIndex = 5
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = " Opcionais"
+        '
+        'ChkBonificados
+        '
+        Me.ChkBonificados.Location = New System.Drawing.Point(16, 24)
+        Me.ChkBonificados.Name = "ChkBonificados"
+        Me.ChkBonificados.Properties.Appearance.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ChkBonificados.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.ChkBonificados.Properties.Appearance.Options.UseFont = True
+        Me.ChkBonificados.Properties.Appearance.Options.UseForeColor = True
+        Me.ChkBonificados.Properties.Caption = "Apenas Compras Bonificadas"
+        Me.ChkBonificados.Size = New System.Drawing.Size(184, 19)
+        Me.ChkBonificados.TabIndex = 4
+        '
+        'ChkDetalhado
+        '
+        Me.ChkDetalhado.EditValue = True
+        Me.ChkDetalhado.Location = New System.Drawing.Point(16, 48)
+        Me.ChkDetalhado.Name = "ChkDetalhado"
+        Me.ChkDetalhado.Properties.Appearance.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ChkDetalhado.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.ChkDetalhado.Properties.Appearance.Options.UseFont = True
+        Me.ChkDetalhado.Properties.Appearance.Options.UseForeColor = True
+        Me.ChkDetalhado.Properties.Caption = "Detalhado"
+        Me.ChkDetalhado.Size = New System.Drawing.Size(184, 19)
+        Me.ChkDetalhado.TabIndex = 4
+        '
+        'txtDataFim
+        '
+        Me.txtDataFim.EditValue = New Date(2005, 10, 24, 0, 0, 0, 0)
+        Me.txtDataFim.EnterMoveNextControl = True
+        Me.txtDataFim.Location = New System.Drawing.Point(110, 43)
+        Me.txtDataFim.Name = "txtDataFim"
+        Me.txtDataFim.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[False]
+        Me.txtDataFim.Properties.Appearance.BorderColor = System.Drawing.SystemColors.Control
+        Me.txtDataFim.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataFim.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataFim.Properties.Appearance.Options.UseBorderColor = True
+        Me.txtDataFim.Properties.Appearance.Options.UseFont = True
+        Me.txtDataFim.Properties.Appearance.Options.UseForeColor = True
+        Me.txtDataFim.Properties.AppearanceDisabled.BackColor = System.Drawing.Color.White
+        Me.txtDataFim.Properties.AppearanceDisabled.BackColor2 = System.Drawing.Color.White
+        Me.txtDataFim.Properties.AppearanceDisabled.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataFim.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataFim.Properties.AppearanceDisabled.Options.UseBackColor = True
+        Me.txtDataFim.Properties.AppearanceDisabled.Options.UseFont = True
+        Me.txtDataFim.Properties.AppearanceDisabled.Options.UseForeColor = True
+        Me.txtDataFim.Properties.AppearanceFocused.BackColor = System.Drawing.SystemColors.Info
+        Me.txtDataFim.Properties.AppearanceFocused.BackColor2 = System.Drawing.SystemColors.Info
+        Me.txtDataFim.Properties.AppearanceFocused.BorderColor = System.Drawing.SystemColors.Highlight
+        Me.txtDataFim.Properties.AppearanceFocused.Options.UseBackColor = True
+        Me.txtDataFim.Properties.AppearanceFocused.Options.UseBorderColor = True
+        Me.txtDataFim.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.txtDataFim.Properties.Mask.BeepOnError = True
+        Me.txtDataFim.Properties.ValidateOnEnterKey = True
+        Me.txtDataFim.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.txtDataFim.Size = New System.Drawing.Size(88, 20)
+        Me.txtDataFim.TabIndex = 1
+        '
+        'txtDataInicio
+        '
+        Me.txtDataInicio.EditValue = New Date(2005, 10, 24, 0, 0, 0, 0)
+        Me.txtDataInicio.EnterMoveNextControl = True
+        Me.txtDataInicio.Location = New System.Drawing.Point(8, 43)
+        Me.txtDataInicio.Name = "txtDataInicio"
+        Me.txtDataInicio.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[False]
+        Me.txtDataInicio.Properties.Appearance.BorderColor = System.Drawing.SystemColors.Control
+        Me.txtDataInicio.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataInicio.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataInicio.Properties.Appearance.Options.UseBorderColor = True
+        Me.txtDataInicio.Properties.Appearance.Options.UseFont = True
+        Me.txtDataInicio.Properties.Appearance.Options.UseForeColor = True
+        Me.txtDataInicio.Properties.AppearanceDisabled.BackColor = System.Drawing.Color.White
+        Me.txtDataInicio.Properties.AppearanceDisabled.BackColor2 = System.Drawing.Color.White
+        Me.txtDataInicio.Properties.AppearanceDisabled.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataInicio.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataInicio.Properties.AppearanceDisabled.Options.UseBackColor = True
+        Me.txtDataInicio.Properties.AppearanceDisabled.Options.UseFont = True
+        Me.txtDataInicio.Properties.AppearanceDisabled.Options.UseForeColor = True
+        Me.txtDataInicio.Properties.AppearanceFocused.BackColor = System.Drawing.SystemColors.Info
+        Me.txtDataInicio.Properties.AppearanceFocused.BackColor2 = System.Drawing.SystemColors.Info
+        Me.txtDataInicio.Properties.AppearanceFocused.BorderColor = System.Drawing.SystemColors.Highlight
+        Me.txtDataInicio.Properties.AppearanceFocused.Options.UseBackColor = True
+        Me.txtDataInicio.Properties.AppearanceFocused.Options.UseBorderColor = True
+        Me.txtDataInicio.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.txtDataInicio.Properties.Mask.BeepOnError = True
+        Me.txtDataInicio.Properties.ValidateOnEnterKey = True
+        Me.txtDataInicio.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.txtDataInicio.Size = New System.Drawing.Size(88, 20)
+        Me.txtDataInicio.TabIndex = 0
+        '
+        'Label2
+        '
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.Location = New System.Drawing.Point(110, 27)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(47, 16)
+        Me.Label2.TabIndex = 7
+        Me.Label2.Text = "Fim"
+        '
+        'btFiltrar
+        '
+        Me.btFiltrar.BackColor = System.Drawing.Color.Transparent
+        Me.btFiltrar.Image = Nothing
+        Me.btFiltrar.Location = New System.Drawing.Point(210, 41)
+        Me.btFiltrar.Name = "btFiltrar"
+        Me.btFiltrar.Size = New System.Drawing.Size(48, 22)
+        Me.btFiltrar.TabIndex = 2
+        Me.btFiltrar.Text = "Filtrar"
+        Me.btFiltrar.UseVisualStyleBackColor = False
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Location = New System.Drawing.Point(8, 27)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(48, 16)
+        Me.Label1.TabIndex = 6
+        Me.Label1.Text = "Inicio"
+        '
+        'lblAguarde
+        '
+        Me.lblAguarde.Appearance.BackColor = System.Drawing.Color.LimeGreen
+        Me.lblAguarde.Appearance.BackColor2 = System.Drawing.Color.Green
+        Me.lblAguarde.Appearance.Font = New System.Drawing.Font("Arial", 16.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.lblAguarde.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        Me.lblAguarde.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblAguarde.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.lblAguarde.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Horizontal
+        Me.lblAguarde.Location = New System.Drawing.Point(317, 328)
+        Me.lblAguarde.Name = "lblAguarde"
+        Me.lblAguarde.Size = New System.Drawing.Size(384, 51)
+        Me.lblAguarde.TabIndex = 496
+        Me.lblAguarde.Text = "Aguarde, consultando servidor"
+        Me.lblAguarde.Visible = False
+        '
+        'lblRodape
+        '
+        Me.lblRodape.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.lblRodape.Appearance.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.lblRodape.Appearance.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.lblRodape.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.lblRodape.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblRodape.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Horizontal
+        Me.lblRodape.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.lblRodape.Location = New System.Drawing.Point(0, 690)
+        Me.lblRodape.Name = "lblRodape"
+        Me.lblRodape.Size = New System.Drawing.Size(1018, 17)
+        Me.lblRodape.TabIndex = 506
+        Me.lblRodape.Text = "F2 Imprime"
+        '
+        'imlMenu
+        '
+        Me.imlMenu.ImageStream = CType(resources.GetObject("imlMenu.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imlMenu.TransparentColor = System.Drawing.Color.Transparent
+        Me.imlMenu.Images.SetKeyName(0, "79.bmp")
+        Me.imlMenu.Images.SetKeyName(1, "PbMenuOperacoes.Image.png")
+        '
+        'dlfMenu
+        '
+        Me.dlfMenu.LookAndFeel.SkinName = "FcamaraMisterChefSkindefault"
+        '
+        'bmrMenu
+        '
+        Me.bmrMenu.AllowShowToolbarsPopup = False
+        Me.bmrMenu.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.barMenu})
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl1)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl2)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl3)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl4)
+        Me.bmrMenu.DockWindowTabFont = New System.Drawing.Font("Arial", 8.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bmrMenu.Form = Me
+        Me.bmrMenu.Images = Me.imlMenu
+        Me.bmrMenu.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnFim, Me.btnOk, Me.btnMenuOperacoes, Me.btnMenuImprime, Me.btnMenuExportar, Me.btnMenuExportarExcel, Me.btnMenuExportarHtml, Me.btnMenuExportarTxt})
+        Me.bmrMenu.LargeImages = Me.imlMenu
+        Me.bmrMenu.MaxItemId = 44
+        Me.bmrMenu.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageEdit1, Me.RepositoryItemTextEdit3})
+        Me.bmrMenu.ShowCloseButton = True
+        '
+        'barMenu
+        '
+        Me.barMenu.BarAppearance.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.barMenu.BarAppearance.Normal.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.barMenu.BarAppearance.Normal.Options.UseForeColor = True
+        Me.barMenu.BarItemHorzIndent = 8
+        Me.barMenu.BarItemVertIndent = 1
+        Me.barMenu.BarName = "Tools"
+        Me.barMenu.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Top
+        Me.barMenu.DockCol = 0
+        Me.barMenu.DockRow = 0
+        Me.barMenu.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.barMenu.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuOperacoes), New DevExpress.XtraBars.LinkPersistInfo(Me.btnFim)})
+        Me.barMenu.OptionsBar.AllowQuickCustomization = False
+        Me.barMenu.OptionsBar.DrawDragBorder = False
+        Me.barMenu.OptionsBar.MultiLine = True
+        Me.barMenu.OptionsBar.UseWholeRow = True
+        Me.barMenu.Text = "Tools"
+        '
+        'btnMenuOperacoes
+        '
+        Me.btnMenuOperacoes.Caption = "&Operações"
+        Me.btnMenuOperacoes.Id = 38
+        Me.btnMenuOperacoes.ImageIndex = 1
+        Me.btnMenuOperacoes.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuImprime), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportar)})
+        Me.btnMenuOperacoes.Name = "btnMenuOperacoes"
+        Me.btnMenuOperacoes.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'btnMenuImprime
+        '
+        Me.btnMenuImprime.Caption = "Imprime"
+        Me.btnMenuImprime.Id = 39
+        Me.btnMenuImprime.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F2)
+        Me.btnMenuImprime.Name = "btnMenuImprime"
+        '
+        'btnMenuExportar
+        '
+        Me.btnMenuExportar.Caption = "Exporta"
+        Me.btnMenuExportar.Id = 40
+        Me.btnMenuExportar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportarExcel), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportarHtml), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportarTxt)})
+        Me.btnMenuExportar.Name = "btnMenuExportar"
+        '
+        'btnMenuExportarExcel
+        '
+        Me.btnMenuExportarExcel.Caption = "Excel"
+        Me.btnMenuExportarExcel.Id = 41
+        Me.btnMenuExportarExcel.Name = "btnMenuExportarExcel"
+        '
+        'btnMenuExportarHtml
+        '
+        Me.btnMenuExportarHtml.Caption = "Html"
+        Me.btnMenuExportarHtml.Id = 42
+        Me.btnMenuExportarHtml.Name = "btnMenuExportarHtml"
+        '
+        'btnMenuExportarTxt
+        '
+        Me.btnMenuExportarTxt.Caption = "Texto"
+        Me.btnMenuExportarTxt.Id = 43
+        Me.btnMenuExportarTxt.Name = "btnMenuExportarTxt"
+        '
+        'btnFim
+        '
+        Me.btnFim.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.btnFim.Caption = "&Fim"
+        Me.btnFim.Id = 18
+        Me.btnFim.ImageIndex = 0
+        Me.btnFim.Name = "btnFim"
+        Me.btnFim.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'BarDockControl1
+        '
+        Me.BarDockControl1.CausesValidation = False
+        Me.BarDockControl1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.BarDockControl1.Location = New System.Drawing.Point(0, 0)
+        Me.BarDockControl1.Size = New System.Drawing.Size(1018, 37)
+        '
+        'BarDockControl2
+        '
+        Me.BarDockControl2.CausesValidation = False
+        Me.BarDockControl2.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.BarDockControl2.Location = New System.Drawing.Point(0, 707)
+        Me.BarDockControl2.Size = New System.Drawing.Size(1018, 0)
+        '
+        'BarDockControl3
+        '
+        Me.BarDockControl3.CausesValidation = False
+        Me.BarDockControl3.Dock = System.Windows.Forms.DockStyle.Left
+        Me.BarDockControl3.Location = New System.Drawing.Point(0, 37)
+        Me.BarDockControl3.Size = New System.Drawing.Size(0, 670)
+        '
+        'BarDockControl4
+        '
+        Me.BarDockControl4.CausesValidation = False
+        Me.BarDockControl4.Dock = System.Windows.Forms.DockStyle.Right
+        Me.BarDockControl4.Location = New System.Drawing.Point(1018, 37)
+        Me.BarDockControl4.Size = New System.Drawing.Size(0, 670)
+        '
+        'btnOk
+        '
+        Me.btnOk.Caption = "Ok"
+        Me.btnOk.Id = 24
+        Me.btnOk.Name = "btnOk"
+        '
+        'RepositoryItemImageEdit1
+        '
+        Me.RepositoryItemImageEdit1.AutoHeight = False
+        Me.RepositoryItemImageEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageEdit1.Name = "RepositoryItemImageEdit1"
+        '
+        'RepositoryItemTextEdit3
+        '
+        Me.RepositoryItemTextEdit3.AutoHeight = False
+        Me.RepositoryItemTextEdit3.Name = "RepositoryItemTextEdit3"
+        '
+        'FRM_RelatorioComprasProdutosPedidoEntregue
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(198, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(1018, 707)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.lblRodape)
+        Me.Controls.Add(Me.lblAguarde)
+        Me.Controls.Add(Me.StiOutlookBarInfosProdutos)
+        Me.Controls.Add(Me.PanelControl1)
+        Me.Controls.Add(Me.BarDockControl3)
+        Me.Controls.Add(Me.BarDockControl4)
+        Me.Controls.Add(Me.BarDockControl2)
+        Me.Controls.Add(Me.BarDockControl1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MinimizeBox = False
+        Me.Name = "FRM_RelatorioComprasProdutosPedidoEntregue"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = ":: Relatório de Compras por Pedido e Data ::"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl1.ResumeLayout(False)
+        Me.PanelControl1.PerformLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCalcEdit2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.StiOutlookBarInfosProdutos.ResumeLayout(False)
+        Me.OutlookPanelLojas.ResumeLayout(False)
+        CType(Me.GridControlLojas, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageComboBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView6, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.OutlookPanelPeriodo.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        CType(Me.ChkBonificados.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ChkDetalhado.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataFim.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataFim.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataInicio.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataInicio.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemTextEdit3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

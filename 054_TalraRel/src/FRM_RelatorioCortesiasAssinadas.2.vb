@@ -1,0 +1,4 @@
+Partial Public Class FRM_RelatorioCortesiasAssinadas
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

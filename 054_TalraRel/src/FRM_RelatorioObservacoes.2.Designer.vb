@@ -1,0 +1,1388 @@
+Partial Class FRM_RelatorioObservacoes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_RelatorioObservacoes))
+        Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.GridControl1 = New DevExpress.XtraGrid.GridControl()
+        Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.ColObservacao = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColSubgupo = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemCalcEdit2 = New DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit()
+        Me.RepositoryItemLookUpEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit()
+        Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridControl2 = New DevExpress.XtraGrid.GridControl()
+        Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.ColCod = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColObservacaoNome = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemCalcEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit()
+        Me.RepositoryItemLookUpEdit2 = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit()
+        Me.GridView4 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.StiOutlookBarInfosProdutos = New Stimulsoft.Controls.StiOutlookBar()
+        Me.OutlookPanelLojas = New Stimulsoft.Controls.StiOutlookPanel()
+        Me.btMarcarTodos = New Stimulsoft.Controls.StiButton()
+        Me.GridControlLojas = New DevExpress.XtraGrid.GridControl()
+        Me.GridView5 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn3 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn4 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn5 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn6 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemImageComboBox3 = New DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox()
+        Me.GridView6 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.OutlookPanelPeriodo = New Stimulsoft.Controls.StiOutlookPanel()
+        Me.btFiltrar = New Stimulsoft.Controls.StiButton()
+        Me.lblAguarde = New DevExpress.XtraEditors.LabelControl()
+        Me.lblRodape = New DevExpress.XtraEditors.LabelControl()
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.barMenu = New DevExpress.XtraBars.Bar()
+        Me.btnMenuImprimir = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuImprimeCompostos = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuObservacoes40Colunas = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuImprimeProdutos = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnObservacoesSubgrupos40Colunas = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuSelecionaProdutosTodosAtendentes = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportar = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuExportaExcel = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuExportaExcelComissoes = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportaExcelProdutos = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportarHtml = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuExportarHtmlComissoes = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportarHtmlProdutos = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportarTXT = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuExportarTXTComissoes = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportarTXTProdutos = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnFim = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarDockControl1 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl2 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl3 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl4 = New DevExpress.XtraBars.BarDockControl()
+        Me.btnOk = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuImprime = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuImprimeComissao = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuImprimeProduto = New DevExpress.XtraBars.BarButtonItem()
+        Me.RepositoryItemImageEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemImageEdit()
+        Me.RepositoryItemTextEdit3 = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
+        Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl1.SuspendLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCalcEdit2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCalcEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemLookUpEdit2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView4, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.StiOutlookBarInfosProdutos.SuspendLayout()
+        Me.OutlookPanelLojas.SuspendLayout()
+        CType(Me.GridControlLojas, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageComboBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView6, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.OutlookPanelPeriodo.SuspendLayout()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemTextEdit3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PanelControl1
+        '
+        Me.PanelControl1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.PanelControl1.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.PanelControl1.Appearance.Options.UseBackColor = True
+        Me.PanelControl1.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.PanelControl1.Controls.Add(Me.PictureBox1)
+        Me.PanelControl1.Controls.Add(Me.GridControl1)
+        Me.PanelControl1.Controls.Add(Me.GridControl2)
+        Me.PanelControl1.Location = New System.Drawing.Point(7, 60)
+        Me.PanelControl1.Name = "PanelControl1"
+        Me.PanelControl1.Size = New System.Drawing.Size(506, 472)
+        Me.PanelControl1.TabIndex = 0
+        Me.PanelControl1.TabStop = True
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(189, 14)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(285, 33)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox1.TabIndex = 445
+        Me.PictureBox1.TabStop = False
+        Me.PictureBox1.Visible = False
+        '
+        'GridControl1
+        '
+        Me.GridControl1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.GridControl1.Location = New System.Drawing.Point(12, 256)
+        Me.GridControl1.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControl1.MainView = Me.GridView2
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCalcEdit2, Me.RepositoryItemLookUpEdit1})
+        Me.GridControl1.Size = New System.Drawing.Size(482, 205)
+        Me.GridControl1.TabIndex = 50
+        Me.GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView2, Me.GridView3})
+        '
+        'GridView2
+        '
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(154, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView2.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView2.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView2.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(59, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(156, Byte), Integer))
+        Me.GridView2.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseFont = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView2.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView2.Appearance.FocusedRow.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseFont = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseFont = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupFooter.Font = New System.Drawing.Font("Arial", 9.75!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.GridView2.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseFont = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.GroupPanel.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupPanel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseFont = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView2.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView2.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView2.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.Options.UseFont = True
+        Me.GridView2.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(88, Byte), Integer), CType(CType(129, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView2.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView2.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Row.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView2.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.Row.Options.UseBackColor = True
+        Me.GridView2.Appearance.Row.Options.UseFont = True
+        Me.GridView2.Appearance.Row.Options.UseForeColor = True
+        Me.GridView2.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(69, Byte), Integer), CType(CType(126, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.GridView2.Appearance.SelectedRow.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseFont = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView2.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.GridView2.AppearancePrint.EvenRow.Font = New System.Drawing.Font("Arial", 6.75!)
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.EvenRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.AppearancePrint.FilterPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.FilterPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.FooterPanel.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.FooterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.FooterPanel.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView2.AppearancePrint.GroupFooter.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.Font = New System.Drawing.Font("Arial", 8.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.GridView2.AppearancePrint.GroupFooter.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseFont = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.GroupFooter.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView2.AppearancePrint.GroupFooter.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridView2.AppearancePrint.GroupRow.BackColor = System.Drawing.Color.LightGray
+        Me.GridView2.AppearancePrint.GroupRow.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupRow.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupRow.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.GroupRow.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridView2.AppearancePrint.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.GridView2.AppearancePrint.HeaderPanel.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.HeaderPanel.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Lines.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.Lines.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Lines.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.Lines.Options.UseFont = True
+        Me.GridView2.AppearancePrint.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.OddRow.Font = New System.Drawing.Font("Arial", 6.75!)
+        Me.GridView2.AppearancePrint.OddRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.OddRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.OddRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.OddRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.AppearancePrint.Preview.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Preview.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Row.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Row.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Row.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.Row.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView2.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.ColObservacao, Me.ColSubgupo})
+        Me.GridView2.CustomizationFormBounds = New System.Drawing.Rectangle(806, 491, 208, 154)
+        Me.GridView2.GridControl = Me.GridControl1
+        Me.GridView2.GroupCount = 1
+        Me.GridView2.GroupRowHeight = 0
+        Me.GridView2.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor", Nothing, "{0:n2}")})
+        Me.GridView2.Name = "GridView2"
+        Me.GridView2.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView2.OptionsNavigation.UseTabKey = False
+        Me.GridView2.OptionsPrint.PrintDetails = True
+        Me.GridView2.OptionsPrint.PrintFilterInfo = True
+        Me.GridView2.OptionsPrint.PrintHorzLines = False
+        Me.GridView2.OptionsPrint.PrintPreview = True
+        Me.GridView2.OptionsPrint.PrintVertLines = False
+        Me.GridView2.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView2.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView2.OptionsView.ShowFooter = True
+        Me.GridView2.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView2.OptionsView.ShowIndicator = False
+        Me.GridView2.PaintStyleName = "MixedXP"
+        Me.GridView2.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColObservacao, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColSubgupo, DevExpress.Data.ColumnSortOrder.Ascending)})
+        '
+        'ColObservacao
+        '
+        Me.ColObservacao.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.ColObservacao.AppearanceCell.Options.UseFont = True
+        Me.ColObservacao.AppearanceCell.Options.UseTextOptions = True
+        Me.ColObservacao.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColObservacao.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColObservacao.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColObservacao.FieldName = "Observação"
+        Me.ColObservacao.Name = "ColObservacao"
+        Me.ColObservacao.OptionsColumn.AllowEdit = False
+        Me.ColObservacao.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColObservacao.OptionsColumn.ReadOnly = True
+        Me.ColObservacao.Width = 181
+        '
+        'ColSubgupo
+        '
+        Me.ColSubgupo.AppearanceCell.Options.UseTextOptions = True
+        Me.ColSubgupo.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColSubgupo.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColSubgupo.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColSubgupo.Caption = "Subgupo"
+        Me.ColSubgupo.FieldName = "Subgrupo"
+        Me.ColSubgupo.Name = "ColSubgupo"
+        Me.ColSubgupo.OptionsColumn.AllowEdit = False
+        Me.ColSubgupo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColSubgupo.OptionsColumn.ReadOnly = True
+        Me.ColSubgupo.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Código Produto", "Total Itens: {0:n0}")})
+        Me.ColSubgupo.Visible = True
+        Me.ColSubgupo.VisibleIndex = 0
+        Me.ColSubgupo.Width = 147
+        '
+        'RepositoryItemCalcEdit2
+        '
+        Me.RepositoryItemCalcEdit2.AutoHeight = False
+        Me.RepositoryItemCalcEdit2.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemCalcEdit2.Name = "RepositoryItemCalcEdit2"
+        '
+        'RepositoryItemLookUpEdit1
+        '
+        Me.RepositoryItemLookUpEdit1.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.RepositoryItemLookUpEdit1.Appearance.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.Appearance.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.Appearance.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AutoHeight = False
+        Me.RepositoryItemLookUpEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemLookUpEdit1.CaseSensitiveSearch = True
+        Me.RepositoryItemLookUpEdit1.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.RepositoryItemLookUpEdit1.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Código Conta", "Código", 10, DevExpress.Utils.FormatType.None, "", False, DevExpress.Utils.HorzAlignment.[Default]), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Nome Conta", "Conta", 25, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.[Default], DevExpress.Data.ColumnSortOrder.Ascending)})
+        Me.RepositoryItemLookUpEdit1.Name = "RepositoryItemLookUpEdit1"
+        Me.RepositoryItemLookUpEdit1.NullText = ""
+        Me.RepositoryItemLookUpEdit1.PopupBorderStyle = DevExpress.XtraEditors.Controls.PopupBorderStyles.Flat
+        Me.RepositoryItemLookUpEdit1.ValidateOnEnterKey = True
+        '
+        'GridView3
+        '
+        Me.GridView3.GridControl = Me.GridControl1
+        Me.GridView3.Name = "GridView3"
+        '
+        'GridControl2
+        '
+        Me.GridControl2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControl2.Location = New System.Drawing.Point(12, 12)
+        Me.GridControl2.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControl2.MainView = Me.GridView1
+        Me.GridControl2.Name = "GridControl2"
+        Me.GridControl2.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCalcEdit1, Me.RepositoryItemLookUpEdit2})
+        Me.GridControl2.Size = New System.Drawing.Size(482, 236)
+        Me.GridControl2.TabIndex = 0
+        Me.GridControl2.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView1, Me.GridView4})
+        '
+        'GridView1
+        '
+        Me.GridView1.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView1.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView1.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView1.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView1.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView1.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(154, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.GridView1.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView1.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView1.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView1.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView1.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView1.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView1.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView1.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView1.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView1.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView1.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView1.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView1.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView1.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView1.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(59, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(156, Byte), Integer))
+        Me.GridView1.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView1.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView1.Appearance.FocusedCell.Options.UseFont = True
+        Me.GridView1.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView1.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView1.Appearance.FocusedRow.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.FocusedRow.Options.UseFont = True
+        Me.GridView1.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView1.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.FooterPanel.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView1.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView1.Appearance.FooterPanel.Options.UseFont = True
+        Me.GridView1.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView1.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView1.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView1.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView1.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView1.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView1.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView1.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView1.Appearance.GroupFooter.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView1.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView1.Appearance.GroupFooter.Options.UseFont = True
+        Me.GridView1.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView1.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView1.Appearance.GroupPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.Appearance.GroupPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView1.Appearance.GroupPanel.Options.UseFont = True
+        Me.GridView1.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView1.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView1.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView1.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.GroupRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView1.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView1.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView1.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView1.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView1.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView1.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView1.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView1.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.GridView1.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView1.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView1.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView1.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.OddRow.Options.UseFont = True
+        Me.GridView1.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView1.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(88, Byte), Integer), CType(CType(129, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView1.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView1.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView1.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.Row.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView1.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.Row.Options.UseBackColor = True
+        Me.GridView1.Appearance.Row.Options.UseFont = True
+        Me.GridView1.Appearance.Row.Options.UseForeColor = True
+        Me.GridView1.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView1.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(69, Byte), Integer), CType(CType(126, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.GridView1.Appearance.SelectedRow.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.SelectedRow.Options.UseFont = True
+        Me.GridView1.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView1.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.GridView1.AppearancePrint.EvenRow.Font = New System.Drawing.Font("Arial", 6.75!)
+        Me.GridView1.AppearancePrint.EvenRow.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.EvenRow.Options.UseFont = True
+        Me.GridView1.AppearancePrint.EvenRow.Options.UseTextOptions = True
+        Me.GridView1.AppearancePrint.EvenRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView1.AppearancePrint.FilterPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.AppearancePrint.FilterPanel.Options.UseFont = True
+        Me.GridView1.AppearancePrint.FooterPanel.BackColor = System.Drawing.Color.Gainsboro
+        Me.GridView1.AppearancePrint.FooterPanel.BackColor2 = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.FooterPanel.BorderColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.FooterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.AppearancePrint.FooterPanel.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.FooterPanel.Options.UseBorderColor = True
+        Me.GridView1.AppearancePrint.FooterPanel.Options.UseFont = True
+        Me.GridView1.AppearancePrint.FooterPanel.Options.UseTextOptions = True
+        Me.GridView1.AppearancePrint.FooterPanel.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView1.AppearancePrint.GroupFooter.BackColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.GroupFooter.BackColor2 = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.GroupFooter.BorderColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.GroupFooter.Font = New System.Drawing.Font("Arial", 8.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.GridView1.AppearancePrint.GroupFooter.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.AppearancePrint.GroupFooter.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.GroupFooter.Options.UseBorderColor = True
+        Me.GridView1.AppearancePrint.GroupFooter.Options.UseFont = True
+        Me.GridView1.AppearancePrint.GroupFooter.Options.UseTextOptions = True
+        Me.GridView1.AppearancePrint.GroupFooter.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView1.AppearancePrint.GroupFooter.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridView1.AppearancePrint.GroupRow.BackColor = System.Drawing.Color.LightGray
+        Me.GridView1.AppearancePrint.GroupRow.BackColor2 = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.GroupRow.BorderColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.GroupRow.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.AppearancePrint.GroupRow.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.GroupRow.Options.UseBorderColor = True
+        Me.GridView1.AppearancePrint.GroupRow.Options.UseFont = True
+        Me.GridView1.AppearancePrint.GroupRow.Options.UseTextOptions = True
+        Me.GridView1.AppearancePrint.GroupRow.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridView1.AppearancePrint.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.GridView1.AppearancePrint.HeaderPanel.BackColor2 = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.HeaderPanel.BorderColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.AppearancePrint.HeaderPanel.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView1.AppearancePrint.HeaderPanel.Options.UseFont = True
+        Me.GridView1.AppearancePrint.Lines.BackColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.Lines.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.AppearancePrint.Lines.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.Lines.Options.UseFont = True
+        Me.GridView1.AppearancePrint.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.OddRow.Font = New System.Drawing.Font("Arial", 6.75!)
+        Me.GridView1.AppearancePrint.OddRow.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.OddRow.Options.UseFont = True
+        Me.GridView1.AppearancePrint.OddRow.Options.UseTextOptions = True
+        Me.GridView1.AppearancePrint.OddRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView1.AppearancePrint.Preview.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.AppearancePrint.Preview.Options.UseFont = True
+        Me.GridView1.AppearancePrint.Row.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.AppearancePrint.Row.Options.UseFont = True
+        Me.GridView1.AppearancePrint.Row.Options.UseTextOptions = True
+        Me.GridView1.AppearancePrint.Row.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView1.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.ColCod, Me.ColObservacaoNome})
+        Me.GridView1.CustomizationFormBounds = New System.Drawing.Rectangle(806, 491, 208, 154)
+        Me.GridView1.GridControl = Me.GridControl2
+        Me.GridView1.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.Hidden
+        Me.GridView1.GroupRowHeight = 0
+        Me.GridView1.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantidade", Nothing, "{0:n2}")})
+        Me.GridView1.Name = "GridView1"
+        Me.GridView1.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView1.OptionsNavigation.UseTabKey = False
+        Me.GridView1.OptionsPrint.PrintDetails = True
+        Me.GridView1.OptionsPrint.PrintFilterInfo = True
+        Me.GridView1.OptionsPrint.PrintPreview = True
+        Me.GridView1.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView1.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView1.OptionsView.ShowFooter = True
+        Me.GridView1.OptionsView.ShowGroupPanel = False
+        Me.GridView1.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView1.OptionsView.ShowIndicator = False
+        Me.GridView1.PaintStyleName = "MixedXP"
+        Me.GridView1.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColCod, DevExpress.Data.ColumnSortOrder.Ascending)})
+        '
+        'ColCod
+        '
+        Me.ColCod.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.ColCod.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColCod.AppearanceCell.Options.UseFont = True
+        Me.ColCod.AppearanceCell.Options.UseForeColor = True
+        Me.ColCod.Caption = "Cód"
+        Me.ColCod.FieldName = "Código Observação"
+        Me.ColCod.Name = "ColCod"
+        Me.ColCod.OptionsColumn.AllowEdit = False
+        Me.ColCod.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCod.OptionsColumn.ReadOnly = True
+        Me.ColCod.Visible = True
+        Me.ColCod.VisibleIndex = 0
+        Me.ColCod.Width = 72
+        '
+        'ColObservacaoNome
+        '
+        Me.ColObservacaoNome.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.ColObservacaoNome.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColObservacaoNome.AppearanceCell.Options.UseFont = True
+        Me.ColObservacaoNome.AppearanceCell.Options.UseForeColor = True
+        Me.ColObservacaoNome.Caption = "Observação"
+        Me.ColObservacaoNome.FieldName = "Observação"
+        Me.ColObservacaoNome.Name = "ColObservacaoNome"
+        Me.ColObservacaoNome.OptionsColumn.AllowEdit = False
+        Me.ColObservacaoNome.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColObservacaoNome.OptionsColumn.ReadOnly = True
+        Me.ColObservacaoNome.Visible = True
+        Me.ColObservacaoNome.VisibleIndex = 1
+        Me.ColObservacaoNome.Width = 385
+        '
+        'RepositoryItemCalcEdit1
+        '
+        Me.RepositoryItemCalcEdit1.AutoHeight = False
+        Me.RepositoryItemCalcEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemCalcEdit1.Name = "RepositoryItemCalcEdit1"
+        '
+        'RepositoryItemLookUpEdit2
+        '
+        Me.RepositoryItemLookUpEdit2.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.RepositoryItemLookUpEdit2.Appearance.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit2.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit2.Appearance.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit2.Appearance.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDown.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDown.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDown.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDown.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDownHeader.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDownHeader.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDownHeader.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDownHeader.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit2.AppearanceFocused.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit2.AppearanceFocused.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit2.AppearanceFocused.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit2.AppearanceFocused.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit2.AutoHeight = False
+        Me.RepositoryItemLookUpEdit2.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemLookUpEdit2.CaseSensitiveSearch = True
+        Me.RepositoryItemLookUpEdit2.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.RepositoryItemLookUpEdit2.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Código Conta", "Código", 10, DevExpress.Utils.FormatType.None, "", False, DevExpress.Utils.HorzAlignment.[Default]), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Nome Conta", "Conta", 25, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.[Default], DevExpress.Data.ColumnSortOrder.Ascending)})
+        Me.RepositoryItemLookUpEdit2.Name = "RepositoryItemLookUpEdit2"
+        Me.RepositoryItemLookUpEdit2.NullText = ""
+        Me.RepositoryItemLookUpEdit2.PopupBorderStyle = DevExpress.XtraEditors.Controls.PopupBorderStyles.Flat
+        Me.RepositoryItemLookUpEdit2.ValidateOnEnterKey = True
+        '
+        'GridView4
+        '
+        Me.GridView4.GridControl = Me.GridControl2
+        Me.GridView4.Name = "GridView4"
+        '
+        'StiOutlookBarInfosProdutos
+        '
+        Me.StiOutlookBarInfosProdutos.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.StiOutlookBarInfosProdutos.AutoScroll = True
+        Me.StiOutlookBarInfosProdutos.Controls.Add(Me.OutlookPanelLojas)
+        Me.StiOutlookBarInfosProdutos.Controls.Add(Me.OutlookPanelPeriodo)
+        Me.StiOutlookBarInfosProdutos.Location = New System.Drawing.Point(520, 60)
+        Me.StiOutlookBarInfosProdutos.Name = "StiOutlookBarInfosProdutos"
+        Me.StiOutlookBarInfosProdutos.Size = New System.Drawing.Size(272, 480)
+        Me.StiOutlookBarInfosProdutos.TabIndex = 441
+        '
+        'OutlookPanelLojas
+        '
+        Me.OutlookPanelLojas.Collapsed = True
+        Me.OutlookPanelLojas.Controls.Add(Me.btMarcarTodos)
+        Me.OutlookPanelLojas.Controls.Add(Me.GridControlLojas)
+        Me.OutlookPanelLojas.Dock = System.Windows.Forms.DockStyle.Top
+        Me.OutlookPanelLojas.Location = New System.Drawing.Point(0, 64)
+        Me.OutlookPanelLojas.Name = "OutlookPanelLojas"
+        Me.OutlookPanelLojas.Padding = New System.Windows.Forms.Padding(2, 22, 2, 2)
+        Me.OutlookPanelLojas.Size = New System.Drawing.Size(272, 312)
+        Me.OutlookPanelLojas.TabIndex = 2
+        Me.OutlookPanelLojas.Text = "Lojas"
+        Me.OutlookPanelLojas.Visible = False
+        '
+        'btMarcarTodos
+        '
+        Me.btMarcarTodos.BackColor = System.Drawing.Color.Transparent
+        Me.btMarcarTodos.Image = Nothing
+        Me.btMarcarTodos.Location = New System.Drawing.Point(152, 24)
+        Me.btMarcarTodos.Name = "btMarcarTodos"
+        Me.btMarcarTodos.Size = New System.Drawing.Size(112, 22)
+        Me.btMarcarTodos.TabIndex = 0
+        Me.btMarcarTodos.Text = "Marcar Todas"
+        Me.btMarcarTodos.UseVisualStyleBackColor = False
+        '
+        'GridControlLojas
+        '
+        Me.GridControlLojas.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControlLojas.Location = New System.Drawing.Point(8, 64)
+        Me.GridControlLojas.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControlLojas.MainView = Me.GridView5
+        Me.GridControlLojas.Name = "GridControlLojas"
+        Me.GridControlLojas.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageComboBox3})
+        Me.GridControlLojas.Size = New System.Drawing.Size(256, 232)
+        Me.GridControlLojas.TabIndex = 1
+        Me.GridControlLojas.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView5, Me.GridView6})
+        '
+        'GridView5
+        '
+        Me.GridView5.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(154, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView5.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView5.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView5.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView5.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(59, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(156, Byte), Integer))
+        Me.GridView5.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView5.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView5.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView5.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView5.Appearance.GroupPanel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridView5.Appearance.GroupRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView5.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.GridView5.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView5.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView5.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.OddRow.Options.UseFont = True
+        Me.GridView5.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView5.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(88, Byte), Integer), CType(CType(129, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView5.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView5.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView5.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.Row.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridView5.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.Row.Options.UseBackColor = True
+        Me.GridView5.Appearance.Row.Options.UseFont = True
+        Me.GridView5.Appearance.Row.Options.UseForeColor = True
+        Me.GridView5.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView5.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(69, Byte), Integer), CType(CType(126, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.GridView5.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView5.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView5.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView5.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn2, Me.GridColumn3, Me.GridColumn4, Me.GridColumn5, Me.GridColumn6})
+        Me.GridView5.CustomizationFormBounds = New System.Drawing.Rectangle(592, 337, 208, 154)
+        Me.GridView5.GridControl = Me.GridControlLojas
+        Me.GridView5.GroupCount = 2
+        Me.GridView5.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.Hidden
+        Me.GridView5.GroupPanelText = "Arraste a coluna para agrupar"
+        Me.GridView5.GroupRowHeight = 0
+        Me.GridView5.Name = "GridView5"
+        Me.GridView5.OptionsBehavior.AllowIncrementalSearch = True
+        Me.GridView5.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView5.OptionsNavigation.UseTabKey = False
+        Me.GridView5.OptionsPrint.PrintDetails = True
+        Me.GridView5.OptionsPrint.PrintFilterInfo = True
+        Me.GridView5.OptionsPrint.PrintPreview = True
+        Me.GridView5.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView5.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView5.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView5.OptionsView.ShowIndicator = False
+        Me.GridView5.PaintStyleName = "Style3D"
+        Me.GridView5.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn6, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn5, DevExpress.Data.ColumnSortOrder.Ascending)})
+        '
+        'GridColumn2
+        '
+        Me.GridColumn2.Caption = "X"
+        Me.GridColumn2.FieldName = "Marcar"
+        Me.GridColumn2.Name = "GridColumn2"
+        Me.GridColumn2.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn2.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn2.Visible = True
+        Me.GridColumn2.VisibleIndex = 0
+        Me.GridColumn2.Width = 105
+        '
+        'GridColumn3
+        '
+        Me.GridColumn3.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn3.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn3.Caption = "Cód."
+        Me.GridColumn3.FieldName = "Código Loja"
+        Me.GridColumn3.Name = "GridColumn3"
+        Me.GridColumn3.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn3.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn3.OptionsColumn.ReadOnly = True
+        Me.GridColumn3.Visible = True
+        Me.GridColumn3.VisibleIndex = 1
+        Me.GridColumn3.Width = 225
+        '
+        'GridColumn4
+        '
+        Me.GridColumn4.Caption = "Loja"
+        Me.GridColumn4.FieldName = "Nome Loja"
+        Me.GridColumn4.Name = "GridColumn4"
+        Me.GridColumn4.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn4.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn4.OptionsColumn.ReadOnly = True
+        Me.GridColumn4.Visible = True
+        Me.GridColumn4.VisibleIndex = 2
+        Me.GridColumn4.Width = 513
+        '
+        'GridColumn5
+        '
+        Me.GridColumn5.Caption = "Cidade"
+        Me.GridColumn5.FieldName = "Cidade"
+        Me.GridColumn5.Name = "GridColumn5"
+        Me.GridColumn5.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn5.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn5.OptionsColumn.ReadOnly = True
+        Me.GridColumn5.Visible = True
+        Me.GridColumn5.VisibleIndex = 3
+        Me.GridColumn5.Width = 55
+        '
+        'GridColumn6
+        '
+        Me.GridColumn6.Caption = "UF"
+        Me.GridColumn6.FieldName = "Estado"
+        Me.GridColumn6.Name = "GridColumn6"
+        Me.GridColumn6.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn6.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn6.OptionsColumn.ReadOnly = True
+        Me.GridColumn6.Visible = True
+        Me.GridColumn6.VisibleIndex = 4
+        Me.GridColumn6.Width = 24
+        '
+        'RepositoryItemImageComboBox3
+        '
+        Me.RepositoryItemImageComboBox3.AutoHeight = False
+        Me.RepositoryItemImageComboBox3.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageComboBox3.Items.AddRange(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() {New DevExpress.XtraEditors.Controls.ImageComboBoxItem("", True, 1)})
+        Me.RepositoryItemImageComboBox3.Name = "RepositoryItemImageComboBox3"
+        '
+        'GridView6
+        '
+        Me.GridView6.GridControl = Me.GridControlLojas
+        Me.GridView6.Name = "GridView6"
+        '
+        'OutlookPanelPeriodo
+        '
+        Me.OutlookPanelPeriodo.Collapsed = True
+        Me.OutlookPanelPeriodo.Controls.Add(Me.btFiltrar)
+        Me.OutlookPanelPeriodo.Dock = System.Windows.Forms.DockStyle.Top
+        Me.OutlookPanelPeriodo.Location = New System.Drawing.Point(0, 0)
+        Me.OutlookPanelPeriodo.Name = "OutlookPanelPeriodo"
+        Me.OutlookPanelPeriodo.Padding = New System.Windows.Forms.Padding(2, 22, 2, 2)
+        Me.OutlookPanelPeriodo.Size = New System.Drawing.Size(272, 64)
+        Me.OutlookPanelPeriodo.TabIndex = 0
+        Me.OutlookPanelPeriodo.Text = " "
+        '
+        'btFiltrar
+        '
+        Me.btFiltrar.BackColor = System.Drawing.Color.Transparent
+        Me.btFiltrar.Image = Nothing
+        Me.btFiltrar.Location = New System.Drawing.Point(216, 32)
+        Me.btFiltrar.Name = "btFiltrar"
+        Me.btFiltrar.Size = New System.Drawing.Size(48, 22)
+        Me.btFiltrar.TabIndex = 2
+        Me.btFiltrar.Text = "Filtrar"
+        Me.btFiltrar.UseVisualStyleBackColor = False
+        '
+        'lblAguarde
+        '
+        Me.lblAguarde.Appearance.BackColor = System.Drawing.Color.LimeGreen
+        Me.lblAguarde.Appearance.BackColor2 = System.Drawing.Color.Green
+        Me.lblAguarde.Appearance.Font = New System.Drawing.Font("Arial", 16.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.lblAguarde.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        Me.lblAguarde.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblAguarde.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.lblAguarde.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.lblAguarde.Location = New System.Drawing.Point(205, 259)
+        Me.lblAguarde.Name = "lblAguarde"
+        Me.lblAguarde.Size = New System.Drawing.Size(384, 51)
+        Me.lblAguarde.TabIndex = 493
+        Me.lblAguarde.Text = "Aguarde, consultando servidor"
+        Me.lblAguarde.Visible = False
+        '
+        'lblRodape
+        '
+        Me.lblRodape.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.lblRodape.Appearance.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.lblRodape.Appearance.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.lblRodape.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.lblRodape.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblRodape.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.lblRodape.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.lblRodape.Location = New System.Drawing.Point(0, 551)
+        Me.lblRodape.Name = "lblRodape"
+        Me.lblRodape.Size = New System.Drawing.Size(794, 17)
+        Me.lblRodape.TabIndex = 494
+        Me.lblRodape.Text = "F2 Imprime"
+        '
+        'imlMenu
+        '
+        Me.imlMenu.ImageStream = CType(resources.GetObject("imlMenu.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imlMenu.TransparentColor = System.Drawing.Color.Transparent
+        Me.imlMenu.Images.SetKeyName(0, "79.bmp")
+        Me.imlMenu.Images.SetKeyName(1, "PbMenuExportar.Image.jpg")
+        Me.imlMenu.Images.SetKeyName(2, "PbMenuExportarExcel.SidebarImage.jpg")
+        Me.imlMenu.Images.SetKeyName(3, "PbMenuExportarHtml.SidebarImage.jpg")
+        Me.imlMenu.Images.SetKeyName(4, "PbMenuExportarTXT.SidebarImage.jpg")
+        Me.imlMenu.Images.SetKeyName(5, "PbMenuImpressos.Image.gif")
+        Me.imlMenu.Images.SetKeyName(6, "PbMenuSelecionaProdutosTodosAtendentes.SidebarImage.gif")
+        '
+        'dlfMenu
+        '
+        Me.dlfMenu.LookAndFeel.SkinName = "TaldaviaMisterChefSkindefault"
+        '
+        'bmrMenu
+        '
+        Me.bmrMenu.AllowShowToolbarsPopup = False
+        Me.bmrMenu.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.barMenu})
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl1)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl2)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl3)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl4)
+        Me.bmrMenu.DockWindowTabFont = New System.Drawing.Font("Arial", 8.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bmrMenu.Form = Me
+        Me.bmrMenu.Images = Me.imlMenu
+        Me.bmrMenu.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnFim, Me.btnOk, Me.btnMenuImprime, Me.btnMenuImprimeComissao, Me.btnMenuImprimeProduto, Me.btnMenuExportar, Me.btnMenuImprimir, Me.btnMenuImprimeCompostos, Me.btnMenuExportaExcel, Me.btnMenuExportarHtml, Me.btnMenuExportaExcelComissoes, Me.btnMenuExportaExcelProdutos, Me.btnMenuExportarHtmlComissoes, Me.btnMenuExportarHtmlProdutos, Me.btnMenuExportarTXT, Me.btnMenuExportarTXTComissoes, Me.btnMenuExportarTXTProdutos, Me.btnMenuObservacoes40Colunas, Me.btnMenuImprimeProdutos, Me.btnObservacoesSubgrupos40Colunas, Me.btnMenuSelecionaProdutosTodosAtendentes})
+        Me.bmrMenu.LargeImages = Me.imlMenu
+        Me.bmrMenu.MaxItemId = 55
+        Me.bmrMenu.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageEdit1, Me.RepositoryItemTextEdit3})
+        Me.bmrMenu.ShowCloseButton = True
+        '
+        'barMenu
+        '
+        Me.barMenu.BarAppearance.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.barMenu.BarAppearance.Normal.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.barMenu.BarAppearance.Normal.Options.UseForeColor = True
+        Me.barMenu.BarItemHorzIndent = 8
+        Me.barMenu.BarItemVertIndent = 1
+        Me.barMenu.BarName = "Tools"
+        Me.barMenu.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Top
+        Me.barMenu.DockCol = 0
+        Me.barMenu.DockRow = 0
+        Me.barMenu.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.barMenu.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuImprimir), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportar), New DevExpress.XtraBars.LinkPersistInfo(Me.btnFim)})
+        Me.barMenu.OptionsBar.AllowQuickCustomization = False
+        Me.barMenu.OptionsBar.DrawDragBorder = False
+        Me.barMenu.OptionsBar.MultiLine = True
+        Me.barMenu.OptionsBar.UseWholeRow = True
+        Me.barMenu.Text = "Tools"
+        '
+        'btnMenuImprimir
+        '
+        Me.btnMenuImprimir.Caption = "&Imprimir"
+        Me.btnMenuImprimir.Id = 33
+        Me.btnMenuImprimir.ImageIndex = 5
+        Me.btnMenuImprimir.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuImprimeCompostos), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuObservacoes40Colunas), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuImprimeProdutos), New DevExpress.XtraBars.LinkPersistInfo(Me.btnObservacoesSubgrupos40Colunas), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuSelecionaProdutosTodosAtendentes)})
+        Me.btnMenuImprimir.Name = "btnMenuImprimir"
+        Me.btnMenuImprimir.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'btnMenuImprimeCompostos
+        '
+        Me.btnMenuImprimeCompostos.Caption = "Imprime somente as observações (80 Colunas)"
+        Me.btnMenuImprimeCompostos.Id = 37
+        Me.btnMenuImprimeCompostos.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F2)
+        Me.btnMenuImprimeCompostos.Name = "btnMenuImprimeCompostos"
+        '
+        'btnMenuObservacoes40Colunas
+        '
+        Me.btnMenuObservacoes40Colunas.Caption = "Imprime somente as observações (40 colunas)"
+        Me.btnMenuObservacoes40Colunas.Id = 51
+        Me.btnMenuObservacoes40Colunas.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F3)
+        Me.btnMenuObservacoes40Colunas.Name = "btnMenuObservacoes40Colunas"
+        '
+        'btnMenuImprimeProdutos
+        '
+        Me.btnMenuImprimeProdutos.Caption = "Imprime Observações com Subgrupos (80 Colunas)"
+        Me.btnMenuImprimeProdutos.Id = 52
+        Me.btnMenuImprimeProdutos.ImageIndex = 5
+        Me.btnMenuImprimeProdutos.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F5)
+        Me.btnMenuImprimeProdutos.Name = "btnMenuImprimeProdutos"
+        '
+        'btnObservacoesSubgrupos40Colunas
+        '
+        Me.btnObservacoesSubgrupos40Colunas.Caption = "Imprime observação com subgrupos"
+        Me.btnObservacoesSubgrupos40Colunas.Id = 53
+        Me.btnObservacoesSubgrupos40Colunas.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F6)
+        Me.btnObservacoesSubgrupos40Colunas.Name = "btnObservacoesSubgrupos40Colunas"
+        '
+        'btnMenuSelecionaProdutosTodosAtendentes
+        '
+        Me.btnMenuSelecionaProdutosTodosAtendentes.Caption = "Lista todas as Observações com Subgrupos"
+        Me.btnMenuSelecionaProdutosTodosAtendentes.Id = 54
+        Me.btnMenuSelecionaProdutosTodosAtendentes.ImageIndex = 6
+        Me.btnMenuSelecionaProdutosTodosAtendentes.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F4)
+        Me.btnMenuSelecionaProdutosTodosAtendentes.Name = "btnMenuSelecionaProdutosTodosAtendentes"
+        '
+        'btnMenuExportar
+        '
+        Me.btnMenuExportar.Caption = "&Exportar"
+        Me.btnMenuExportar.Id = 32
+        Me.btnMenuExportar.ImageIndex = 1
+        Me.btnMenuExportar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportaExcel), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportarHtml), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportarTXT)})
+        Me.btnMenuExportar.Name = "btnMenuExportar"
+        Me.btnMenuExportar.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'btnMenuExportaExcel
+        '
+        Me.btnMenuExportaExcel.Caption = "Excel"
+        Me.btnMenuExportaExcel.Id = 39
+        Me.btnMenuExportaExcel.ImageIndex = 2
+        Me.btnMenuExportaExcel.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportaExcelComissoes), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportaExcelProdutos)})
+        Me.btnMenuExportaExcel.Name = "btnMenuExportaExcel"
+        '
+        'btnMenuExportaExcelComissoes
+        '
+        Me.btnMenuExportaExcelComissoes.Caption = "Comissões"
+        Me.btnMenuExportaExcelComissoes.Id = 42
+        Me.btnMenuExportaExcelComissoes.ImageIndex = 2
+        Me.btnMenuExportaExcelComissoes.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F5)
+        Me.btnMenuExportaExcelComissoes.Name = "btnMenuExportaExcelComissoes"
+        '
+        'btnMenuExportaExcelProdutos
+        '
+        Me.btnMenuExportaExcelProdutos.Caption = "&Produtos"
+        Me.btnMenuExportaExcelProdutos.Id = 43
+        Me.btnMenuExportaExcelProdutos.ImageIndex = 2
+        Me.btnMenuExportaExcelProdutos.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F6)
+        Me.btnMenuExportaExcelProdutos.Name = "btnMenuExportaExcelProdutos"
+        '
+        'btnMenuExportarHtml
+        '
+        Me.btnMenuExportarHtml.Caption = "&Html"
+        Me.btnMenuExportarHtml.Id = 40
+        Me.btnMenuExportarHtml.ImageIndex = 3
+        Me.btnMenuExportarHtml.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportarHtmlComissoes), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportarHtmlProdutos)})
+        Me.btnMenuExportarHtml.Name = "btnMenuExportarHtml"
+        '
+        'btnMenuExportarHtmlComissoes
+        '
+        Me.btnMenuExportarHtmlComissoes.Caption = "&Comissões"
+        Me.btnMenuExportarHtmlComissoes.Id = 46
+        Me.btnMenuExportarHtmlComissoes.ImageIndex = 3
+        Me.btnMenuExportarHtmlComissoes.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F7)
+        Me.btnMenuExportarHtmlComissoes.Name = "btnMenuExportarHtmlComissoes"
+        '
+        'btnMenuExportarHtmlProdutos
+        '
+        Me.btnMenuExportarHtmlProdutos.Caption = "&Produtos"
+        Me.btnMenuExportarHtmlProdutos.Id = 47
+        Me.btnMenuExportarHtmlProdutos.ImageIndex = 3
+        Me.btnMenuExportarHtmlProdutos.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F8)
+        Me.btnMenuExportarHtmlProdutos.Name = "btnMenuExportarHtmlProdutos"
+        '
+        'btnMenuExportarTXT
+        '
+        Me.btnMenuExportarTXT.Caption = "Texto"
+        Me.btnMenuExportarTXT.Id = 48
+        Me.btnMenuExportarTXT.ImageIndex = 4
+        Me.btnMenuExportarTXT.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportarTXTComissoes), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportarTXTProdutos)})
+        Me.btnMenuExportarTXT.Name = "btnMenuExportarTXT"
+        '
+        'btnMenuExportarTXTComissoes
+        '
+        Me.btnMenuExportarTXTComissoes.Caption = "&Comissões"
+        Me.btnMenuExportarTXTComissoes.Id = 49
+        Me.btnMenuExportarTXTComissoes.ImageIndex = 4
+        Me.btnMenuExportarTXTComissoes.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F9)
+        Me.btnMenuExportarTXTComissoes.Name = "btnMenuExportarTXTComissoes"
+        '
+        'btnMenuExportarTXTProdutos
+        '
+        Me.btnMenuExportarTXTProdutos.Caption = "&Produtos"
+        Me.btnMenuExportarTXTProdutos.Id = 50
+        Me.btnMenuExportarTXTProdutos.ImageIndex = 4
+        Me.btnMenuExportarTXTProdutos.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F10)
+        Me.btnMenuExportarTXTProdutos.Name = "btnMenuExportarTXTProdutos"
+        '
+        'btnFim
+        '
+        Me.btnFim.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.btnFim.Caption = "&Fim"
+        Me.btnFim.Id = 18
+        Me.btnFim.ImageIndex = 0
+        Me.btnFim.Name = "btnFim"
+        Me.btnFim.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'BarDockControl1
+        '
+        Me.BarDockControl1.CausesValidation = False
+        Me.BarDockControl1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.BarDockControl1.Location = New System.Drawing.Point(0, 0)
+        Me.BarDockControl1.Size = New System.Drawing.Size(794, 37)
+        '
+        'BarDockControl2
+        '
+        Me.BarDockControl2.CausesValidation = False
+        Me.BarDockControl2.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.BarDockControl2.Location = New System.Drawing.Point(0, 568)
+        Me.BarDockControl2.Size = New System.Drawing.Size(794, 0)
+        '
+        'BarDockControl3
+        '
+        Me.BarDockControl3.CausesValidation = False
+        Me.BarDockControl3.Dock = System.Windows.Forms.DockStyle.Left
+        Me.BarDockControl3.Location = New System.Drawing.Point(0, 37)
+        Me.BarDockControl3.Size = New System.Drawing.Size(0, 531)
+        '
+        'BarDockControl4
+        '
+        Me.BarDockControl4.CausesValidation = False
+        Me.BarDockControl4.Dock = System.Windows.Forms.DockStyle.Right
+        Me.BarDockControl4.Location = New System.Drawing.Point(794, 37)
+        Me.BarDockControl4.Size = New System.Drawing.Size(0, 531)
+        '
+        'btnOk
+        '
+        Me.btnOk.Caption = "Ok"
+        Me.btnOk.Id = 24
+        Me.btnOk.Name = "btnOk"
+        '
+        'btnMenuImprime
+        '
+        Me.btnMenuImprime.Caption = "Imprimir"
+        Me.btnMenuImprime.Id = 29
+        Me.btnMenuImprime.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuImprimeComissao), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuImprimeProduto)})
+        Me.btnMenuImprime.Name = "btnMenuImprime"
+        '
+        'btnMenuImprimeComissao
+        '
+        Me.btnMenuImprimeComissao.Caption = "Comissões"
+        Me.btnMenuImprimeComissao.Id = 30
+        Me.btnMenuImprimeComissao.Name = "btnMenuImprimeComissao"
+        '
+        'btnMenuImprimeProduto
+        '
+        Me.btnMenuImprimeProduto.Caption = "Produtos do Atendente"
+        Me.btnMenuImprimeProduto.Id = 31
+        Me.btnMenuImprimeProduto.Name = "btnMenuImprimeProduto"
+        '
+        'RepositoryItemImageEdit1
+        '
+        Me.RepositoryItemImageEdit1.AutoHeight = False
+        Me.RepositoryItemImageEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageEdit1.Name = "RepositoryItemImageEdit1"
+        '
+        'RepositoryItemTextEdit3
+        '
+        Me.RepositoryItemTextEdit3.AutoHeight = False
+        Me.RepositoryItemTextEdit3.Name = "RepositoryItemTextEdit3"
+        '
+        'LabelControl2
+        '
+        Me.LabelControl2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.LabelControl2.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(97, Byte), Integer), CType(CType(135, Byte), Integer), CType(CType(208, Byte), Integer))
+        Me.LabelControl2.Appearance.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(67, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(161, Byte), Integer))
+        Me.LabelControl2.Appearance.BorderColor = System.Drawing.Color.Transparent
+        Me.LabelControl2.Appearance.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.LabelControl2.Appearance.ForeColor = System.Drawing.Color.White
+        Me.LabelControl2.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.LabelControl2.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.LabelControl2.Location = New System.Drawing.Point(520, 40)
+        Me.LabelControl2.Name = "LabelControl2"
+        Me.LabelControl2.Size = New System.Drawing.Size(271, 21)
+        Me.LabelControl2.TabIndex = 502
+        Me.LabelControl2.Text = "Filtros"
+        '
+        'LabelControl1
+        '
+        Me.LabelControl1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.LabelControl1.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(97, Byte), Integer), CType(CType(135, Byte), Integer), CType(CType(208, Byte), Integer))
+        Me.LabelControl1.Appearance.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(67, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(161, Byte), Integer))
+        Me.LabelControl1.Appearance.BorderColor = System.Drawing.Color.Transparent
+        Me.LabelControl1.Appearance.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.LabelControl1.Appearance.ForeColor = System.Drawing.Color.White
+        Me.LabelControl1.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.LabelControl1.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl1.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.LabelControl1.Location = New System.Drawing.Point(7, 40)
+        Me.LabelControl1.Name = "LabelControl1"
+        Me.LabelControl1.Size = New System.Drawing.Size(506, 21)
+        Me.LabelControl1.TabIndex = 501
+        Me.LabelControl1.Text = "Observações"
+        '
+        'Appearance
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(198, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(794, 568)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.LabelControl2)
+        Me.Controls.Add(Me.LabelControl1)
+        Me.Controls.Add(Me.lblRodape)
+        Me.Controls.Add(Me.lblAguarde)
+        Me.Controls.Add(Me.StiOutlookBarInfosProdutos)
+        Me.Controls.Add(Me.PanelControl1)
+        Me.Controls.Add(Me.BarDockControl3)
+        Me.Controls.Add(Me.BarDockControl4)
+        Me.Controls.Add(Me.BarDockControl2)
+        Me.Controls.Add(Me.BarDockControl1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FRM_RelatorioObservacoes"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = ".: Relatórios de Observações :."
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl1.ResumeLayout(False)
+        Me.PanelControl1.PerformLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCalcEdit2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCalcEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemLookUpEdit2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView4, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.StiOutlookBarInfosProdutos.ResumeLayout(False)
+        Me.OutlookPanelLojas.ResumeLayout(False)
+        CType(Me.GridControlLojas, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageComboBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView6, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.OutlookPanelPeriodo.ResumeLayout(False)
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemTextEdit3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

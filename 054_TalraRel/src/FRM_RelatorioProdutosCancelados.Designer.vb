@@ -1,0 +1,1474 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FRM_RelatorioProdutosCancelados
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Descartar substituições de formulário para limpar a lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Exigido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_RelatorioProdutosCancelados))
+        Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.GridControl1 = New DevExpress.XtraGrid.GridControl()
+        Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.ColDataCaixa = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColPeriodo = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColOperador = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColCupom = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColSequencia = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColCodigo = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColProduto = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColQuantidade = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColPreco = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColTotal = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColSituacao = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColMotivo = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColHoraExclusao = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColMesa = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.ColAtendente = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemCalcEdit2 = New DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit()
+        Me.RepositoryItemLookUpEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit()
+        Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.StiOutlookBarInfosProdutos = New Stimulsoft.Controls.StiOutlookBar()
+        Me.OutlookPanelLojas = New Stimulsoft.Controls.StiOutlookPanel()
+        Me.btMarcarTodos = New Stimulsoft.Controls.StiButton()
+        Me.GridControlLojas = New DevExpress.XtraGrid.GridControl()
+        Me.GridView5 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn3 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn4 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn5 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn6 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemImageComboBox3 = New DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox()
+        Me.GridView6 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.OutlookPanelPeriodo = New Stimulsoft.Controls.StiOutlookPanel()
+        Me.txtDataFim = New DevExpress.XtraEditors.DateEdit()
+        Me.txtDataInicio = New DevExpress.XtraEditors.DateEdit()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.btFiltrar = New Stimulsoft.Controls.StiButton()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lblAguarde = New DevExpress.XtraEditors.LabelControl()
+        Me.lblRodape = New DevExpress.XtraEditors.LabelControl()
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.barMenu = New DevExpress.XtraBars.Bar()
+        Me.btnMenuImprimir = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuImprimeProdutos = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportar = New DevExpress.XtraBars.BarSubItem()
+        Me.btnExportarExcel = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnExportarHtml = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnExportarTXT = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnFim = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarDockControl1 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl2 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl3 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl4 = New DevExpress.XtraBars.BarDockControl()
+        Me.btnOk = New DevExpress.XtraBars.BarButtonItem()
+        Me.RepositoryItemImageEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemImageEdit()
+        Me.RepositoryItemTextEdit3 = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl1.SuspendLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCalcEdit2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.StiOutlookBarInfosProdutos.SuspendLayout()
+        Me.OutlookPanelLojas.SuspendLayout()
+        CType(Me.GridControlLojas, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageComboBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView6, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.OutlookPanelPeriodo.SuspendLayout()
+        CType(Me.txtDataFim.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataFim.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataInicio.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataInicio.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemTextEdit3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PanelControl1
+        '
+        Me.PanelControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PanelControl1.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.PanelControl1.Appearance.Options.UseBackColor = True
+        Me.PanelControl1.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.PanelControl1.Controls.Add(Me.PictureBox1)
+        Me.PanelControl1.Controls.Add(Me.GridControl1)
+        Me.PanelControl1.Location = New System.Drawing.Point(7, 38)
+        Me.PanelControl1.Name = "PanelControl1"
+        Me.PanelControl1.Size = New System.Drawing.Size(721, 672)
+        Me.PanelControl1.TabIndex = 0
+        Me.PanelControl1.TabStop = True
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(384, 160)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(285, 33)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox1.TabIndex = 445
+        Me.PictureBox1.TabStop = False
+        Me.PictureBox1.Visible = False
+        '
+        'GridControl1
+        '
+        Me.GridControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControl1.Location = New System.Drawing.Point(12, 12)
+        Me.GridControl1.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControl1.MainView = Me.GridView2
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCalcEdit2, Me.RepositoryItemLookUpEdit1})
+        Me.GridControl1.Size = New System.Drawing.Size(697, 648)
+        Me.GridControl1.TabIndex = 50
+        Me.GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView2, Me.GridView3})
+        '
+        'GridView2
+        '
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(247, 251, 255)
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(154, 190, 243)
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(247, 251, 255)
+        Me.GridView2.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView2.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(231, 242, 254)
+        Me.GridView2.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView2.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(62, 109, 185)
+        Me.GridView2.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(59, 97, 156)
+        Me.GridView2.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseFont = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView2.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(49, 106, 197)
+        Me.GridView2.Appearance.FocusedRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseFont = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FooterPanel.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseFont = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupFooter.Font = New System.Drawing.Font("Arial", 8.25!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.GridView2.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseFont = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(62, 109, 185)
+        Me.GridView2.Appearance.GroupPanel.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.GroupPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseFont = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView2.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(106, 153, 228)
+        Me.GridView2.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(208, 224, 251)
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(99, 127, 196)
+        Me.GridView2.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.Options.UseFont = True
+        Me.GridView2.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(249, 252, 255)
+        Me.GridView2.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(88, 129, 185)
+        Me.GridView2.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView2.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView2.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Row.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.Row.Options.UseBackColor = True
+        Me.GridView2.Appearance.Row.Options.UseFont = True
+        Me.GridView2.Appearance.Row.Options.UseForeColor = True
+        Me.GridView2.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(69, 126, 217)
+        Me.GridView2.Appearance.SelectedRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseFont = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(99, 127, 196)
+        Me.GridView2.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.EvenRow.BackColor = System.Drawing.Color.FromArgb(224, 224, 224)
+        Me.GridView2.AppearancePrint.EvenRow.Font = New System.Drawing.Font("Arial", 6.75!)
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.EvenRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.AppearancePrint.FilterPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.FilterPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.FooterPanel.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.FooterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.FooterPanel.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView2.AppearancePrint.GroupFooter.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.Font = New System.Drawing.Font("Arial", 9.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.GridView2.AppearancePrint.GroupFooter.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseFont = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.GroupFooter.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView2.AppearancePrint.GroupFooter.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridView2.AppearancePrint.GroupRow.BackColor = System.Drawing.Color.LightGray
+        Me.GridView2.AppearancePrint.GroupRow.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupRow.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.GroupRow.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridView2.AppearancePrint.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(224, 224, 224)
+        Me.GridView2.AppearancePrint.HeaderPanel.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.HeaderPanel.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Lines.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.Lines.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Lines.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.Lines.Options.UseFont = True
+        Me.GridView2.AppearancePrint.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.OddRow.Font = New System.Drawing.Font("Arial", 6.75!)
+        Me.GridView2.AppearancePrint.OddRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.OddRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.OddRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.OddRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.AppearancePrint.Preview.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Preview.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Row.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Row.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Row.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.Row.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView2.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.ColDataCaixa, Me.ColPeriodo, Me.ColOperador, Me.ColCupom, Me.ColSequencia, Me.ColCodigo, Me.ColProduto, Me.ColQuantidade, Me.ColPreco, Me.ColTotal, Me.ColSituacao, Me.ColMotivo, Me.ColHoraExclusao, Me.ColMesa, Me.ColAtendente})
+        Me.GridView2.CustomizationFormBounds = New System.Drawing.Rectangle(806, 491, 208, 154)
+        Me.GridView2.GridControl = Me.GridControl1
+        Me.GridView2.GroupCount = 3
+        Me.GridView2.GroupPanelText = "Arraste a coluna para agrupar."
+        Me.GridView2.GroupRowHeight = 0
+        Me.GridView2.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Count, "Código Produto", Nothing, "(Total = {0:n0})")})
+        Me.GridView2.Name = "GridView2"
+        Me.GridView2.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView2.OptionsNavigation.UseTabKey = False
+        Me.GridView2.OptionsPrint.PrintDetails = True
+        Me.GridView2.OptionsPrint.PrintFilterInfo = True
+        Me.GridView2.OptionsPrint.PrintHorzLines = False
+        Me.GridView2.OptionsPrint.PrintPreview = True
+        Me.GridView2.OptionsPrint.PrintVertLines = False
+        Me.GridView2.OptionsView.ColumnAutoWidth = False
+        Me.GridView2.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView2.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView2.OptionsView.ShowAutoFilterRow = True
+        Me.GridView2.OptionsView.ShowFooter = True
+        Me.GridView2.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView2.OptionsView.ShowIndicator = False
+        Me.GridView2.PaintStyleName = "MixedXP"
+        Me.GridView2.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColDataCaixa, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColPeriodo, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColOperador, DevExpress.Data.ColumnSortOrder.Ascending)})
+        '
+        'ColDataCaixa
+        '
+        Me.ColDataCaixa.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColDataCaixa.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColDataCaixa.AppearanceCell.Options.UseFont = True
+        Me.ColDataCaixa.AppearanceCell.Options.UseForeColor = True
+        Me.ColDataCaixa.AppearanceCell.Options.UseTextOptions = True
+        Me.ColDataCaixa.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.ColDataCaixa.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColDataCaixa.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColDataCaixa.AppearanceHeader.Options.UseFont = True
+        Me.ColDataCaixa.AppearanceHeader.Options.UseForeColor = True
+        Me.ColDataCaixa.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColDataCaixa.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.ColDataCaixa.Caption = "Data Caixa"
+        Me.ColDataCaixa.FieldName = "Data Caixa"
+        Me.ColDataCaixa.Name = "ColDataCaixa"
+        Me.ColDataCaixa.OptionsColumn.AllowEdit = False
+        Me.ColDataCaixa.OptionsColumn.AllowFocus = False
+        Me.ColDataCaixa.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColDataCaixa.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColDataCaixa.OptionsColumn.ReadOnly = True
+        Me.ColDataCaixa.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColDataCaixa.Width = 90
+        '
+        'ColPeriodo
+        '
+        Me.ColPeriodo.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColPeriodo.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColPeriodo.AppearanceCell.Options.UseFont = True
+        Me.ColPeriodo.AppearanceCell.Options.UseForeColor = True
+        Me.ColPeriodo.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColPeriodo.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColPeriodo.AppearanceHeader.Options.UseFont = True
+        Me.ColPeriodo.AppearanceHeader.Options.UseForeColor = True
+        Me.ColPeriodo.Caption = "Periodo"
+        Me.ColPeriodo.FieldName = "Período"
+        Me.ColPeriodo.Name = "ColPeriodo"
+        Me.ColPeriodo.OptionsColumn.AllowEdit = False
+        Me.ColPeriodo.OptionsColumn.AllowFocus = False
+        Me.ColPeriodo.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPeriodo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPeriodo.OptionsColumn.ReadOnly = True
+        Me.ColPeriodo.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        '
+        'ColOperador
+        '
+        Me.ColOperador.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColOperador.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColOperador.AppearanceCell.Options.UseFont = True
+        Me.ColOperador.AppearanceCell.Options.UseForeColor = True
+        Me.ColOperador.AppearanceCell.Options.UseTextOptions = True
+        Me.ColOperador.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColOperador.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColOperador.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColOperador.AppearanceHeader.Options.UseFont = True
+        Me.ColOperador.AppearanceHeader.Options.UseForeColor = True
+        Me.ColOperador.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColOperador.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColOperador.Caption = "Operador"
+        Me.ColOperador.FieldName = "Operador"
+        Me.ColOperador.Name = "ColOperador"
+        Me.ColOperador.OptionsColumn.AllowEdit = False
+        Me.ColOperador.OptionsColumn.AllowFocus = False
+        Me.ColOperador.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColOperador.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColOperador.OptionsColumn.ReadOnly = True
+        Me.ColOperador.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColOperador.Width = 181
+        '
+        'ColCupom
+        '
+        Me.ColCupom.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColCupom.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColCupom.AppearanceCell.Options.UseFont = True
+        Me.ColCupom.AppearanceCell.Options.UseForeColor = True
+        Me.ColCupom.AppearanceCell.Options.UseTextOptions = True
+        Me.ColCupom.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCupom.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColCupom.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColCupom.AppearanceHeader.Options.UseFont = True
+        Me.ColCupom.AppearanceHeader.Options.UseForeColor = True
+        Me.ColCupom.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColCupom.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCupom.Caption = "Nº Cupom"
+        Me.ColCupom.FieldName = "Nº Cupom"
+        Me.ColCupom.Name = "ColCupom"
+        Me.ColCupom.OptionsColumn.AllowEdit = False
+        Me.ColCupom.OptionsColumn.AllowFocus = False
+        Me.ColCupom.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCupom.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCupom.OptionsColumn.ReadOnly = True
+        Me.ColCupom.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColCupom.Visible = True
+        Me.ColCupom.VisibleIndex = 1
+        Me.ColCupom.Width = 106
+        '
+        'ColSequencia
+        '
+        Me.ColSequencia.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColSequencia.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColSequencia.AppearanceCell.Options.UseFont = True
+        Me.ColSequencia.AppearanceCell.Options.UseForeColor = True
+        Me.ColSequencia.AppearanceCell.Options.UseTextOptions = True
+        Me.ColSequencia.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColSequencia.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColSequencia.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColSequencia.AppearanceHeader.Options.UseFont = True
+        Me.ColSequencia.AppearanceHeader.Options.UseForeColor = True
+        Me.ColSequencia.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColSequencia.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColSequencia.Caption = "Sequencia"
+        Me.ColSequencia.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColSequencia.FieldName = "Numero Sequencia"
+        Me.ColSequencia.Name = "ColSequencia"
+        Me.ColSequencia.OptionsColumn.AllowEdit = False
+        Me.ColSequencia.OptionsColumn.AllowFocus = False
+        Me.ColSequencia.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColSequencia.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColSequencia.OptionsColumn.ReadOnly = True
+        Me.ColSequencia.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColSequencia.Width = 69
+        '
+        'ColCodigo
+        '
+        Me.ColCodigo.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColCodigo.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColCodigo.AppearanceCell.Options.UseFont = True
+        Me.ColCodigo.AppearanceCell.Options.UseForeColor = True
+        Me.ColCodigo.AppearanceCell.Options.UseTextOptions = True
+        Me.ColCodigo.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCodigo.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColCodigo.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColCodigo.AppearanceHeader.Options.UseFont = True
+        Me.ColCodigo.AppearanceHeader.Options.UseForeColor = True
+        Me.ColCodigo.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColCodigo.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCodigo.Caption = "Codigo"
+        Me.ColCodigo.FieldName = "Código Produto"
+        Me.ColCodigo.Name = "ColCodigo"
+        Me.ColCodigo.OptionsColumn.AllowEdit = False
+        Me.ColCodigo.OptionsColumn.AllowFocus = False
+        Me.ColCodigo.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCodigo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCodigo.OptionsColumn.ReadOnly = True
+        Me.ColCodigo.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColCodigo.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count)})
+        Me.ColCodigo.Visible = True
+        Me.ColCodigo.VisibleIndex = 3
+        Me.ColCodigo.Width = 115
+        '
+        'ColProduto
+        '
+        Me.ColProduto.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColProduto.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColProduto.AppearanceCell.Options.UseFont = True
+        Me.ColProduto.AppearanceCell.Options.UseForeColor = True
+        Me.ColProduto.AppearanceCell.Options.UseTextOptions = True
+        Me.ColProduto.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColProduto.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColProduto.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColProduto.AppearanceHeader.Options.UseFont = True
+        Me.ColProduto.AppearanceHeader.Options.UseForeColor = True
+        Me.ColProduto.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColProduto.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColProduto.Caption = "Produto"
+        Me.ColProduto.FieldName = "Nome Produto"
+        Me.ColProduto.Name = "ColProduto"
+        Me.ColProduto.OptionsColumn.AllowEdit = False
+        Me.ColProduto.OptionsColumn.AllowFocus = False
+        Me.ColProduto.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColProduto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColProduto.OptionsColumn.ReadOnly = True
+        Me.ColProduto.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColProduto.Visible = True
+        Me.ColProduto.VisibleIndex = 4
+        Me.ColProduto.Width = 199
+        '
+        'ColQuantidade
+        '
+        Me.ColQuantidade.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColQuantidade.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColQuantidade.AppearanceCell.Options.UseFont = True
+        Me.ColQuantidade.AppearanceCell.Options.UseForeColor = True
+        Me.ColQuantidade.AppearanceCell.Options.UseTextOptions = True
+        Me.ColQuantidade.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColQuantidade.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColQuantidade.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColQuantidade.AppearanceHeader.Options.UseFont = True
+        Me.ColQuantidade.AppearanceHeader.Options.UseForeColor = True
+        Me.ColQuantidade.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColQuantidade.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColQuantidade.Caption = "Quantidade"
+        Me.ColQuantidade.DisplayFormat.FormatString = "{0:n4}"
+        Me.ColQuantidade.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColQuantidade.FieldName = "Quantidade"
+        Me.ColQuantidade.Name = "ColQuantidade"
+        Me.ColQuantidade.OptionsColumn.AllowEdit = False
+        Me.ColQuantidade.OptionsColumn.AllowFocus = False
+        Me.ColQuantidade.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColQuantidade.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColQuantidade.OptionsColumn.ReadOnly = True
+        Me.ColQuantidade.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColQuantidade.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantidade", "{0:n4}")})
+        Me.ColQuantidade.Visible = True
+        Me.ColQuantidade.VisibleIndex = 5
+        Me.ColQuantidade.Width = 93
+        '
+        'ColPreco
+        '
+        Me.ColPreco.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColPreco.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColPreco.AppearanceCell.Options.UseFont = True
+        Me.ColPreco.AppearanceCell.Options.UseForeColor = True
+        Me.ColPreco.AppearanceCell.Options.UseTextOptions = True
+        Me.ColPreco.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColPreco.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColPreco.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColPreco.AppearanceHeader.Options.UseFont = True
+        Me.ColPreco.AppearanceHeader.Options.UseForeColor = True
+        Me.ColPreco.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColPreco.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColPreco.Caption = "Preço"
+        Me.ColPreco.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColPreco.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColPreco.FieldName = "Preço"
+        Me.ColPreco.Name = "ColPreco"
+        Me.ColPreco.OptionsColumn.AllowEdit = False
+        Me.ColPreco.OptionsColumn.AllowFocus = False
+        Me.ColPreco.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPreco.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPreco.OptionsColumn.ReadOnly = True
+        Me.ColPreco.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColPreco.Visible = True
+        Me.ColPreco.VisibleIndex = 6
+        Me.ColPreco.Width = 106
+        '
+        'ColTotal
+        '
+        Me.ColTotal.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColTotal.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColTotal.AppearanceCell.Options.UseFont = True
+        Me.ColTotal.AppearanceCell.Options.UseForeColor = True
+        Me.ColTotal.AppearanceCell.Options.UseTextOptions = True
+        Me.ColTotal.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColTotal.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColTotal.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColTotal.AppearanceHeader.Options.UseFont = True
+        Me.ColTotal.AppearanceHeader.Options.UseForeColor = True
+        Me.ColTotal.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColTotal.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColTotal.Caption = "Total"
+        Me.ColTotal.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColTotal.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColTotal.FieldName = "Total"
+        Me.ColTotal.Name = "ColTotal"
+        Me.ColTotal.OptionsColumn.AllowEdit = False
+        Me.ColTotal.OptionsColumn.AllowFocus = False
+        Me.ColTotal.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColTotal.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColTotal.OptionsColumn.ReadOnly = True
+        Me.ColTotal.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColTotal.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Total", "{0:n2}")})
+        Me.ColTotal.Visible = True
+        Me.ColTotal.VisibleIndex = 7
+        Me.ColTotal.Width = 93
+        '
+        'ColSituacao
+        '
+        Me.ColSituacao.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColSituacao.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColSituacao.AppearanceCell.Options.UseFont = True
+        Me.ColSituacao.AppearanceCell.Options.UseForeColor = True
+        Me.ColSituacao.AppearanceCell.Options.UseTextOptions = True
+        Me.ColSituacao.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColSituacao.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColSituacao.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColSituacao.AppearanceHeader.Options.UseFont = True
+        Me.ColSituacao.AppearanceHeader.Options.UseForeColor = True
+        Me.ColSituacao.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColSituacao.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColSituacao.Caption = "Situação"
+        Me.ColSituacao.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColSituacao.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColSituacao.FieldName = "Situação"
+        Me.ColSituacao.Name = "ColSituacao"
+        Me.ColSituacao.OptionsColumn.AllowEdit = False
+        Me.ColSituacao.OptionsColumn.AllowFocus = False
+        Me.ColSituacao.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColSituacao.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColSituacao.OptionsColumn.ReadOnly = True
+        Me.ColSituacao.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColSituacao.Visible = True
+        Me.ColSituacao.VisibleIndex = 9
+        Me.ColSituacao.Width = 116
+        '
+        'ColMotivo
+        '
+        Me.ColMotivo.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColMotivo.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColMotivo.AppearanceCell.Options.UseFont = True
+        Me.ColMotivo.AppearanceCell.Options.UseForeColor = True
+        Me.ColMotivo.AppearanceCell.Options.UseTextOptions = True
+        Me.ColMotivo.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColMotivo.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColMotivo.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColMotivo.AppearanceHeader.Options.UseFont = True
+        Me.ColMotivo.AppearanceHeader.Options.UseForeColor = True
+        Me.ColMotivo.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColMotivo.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColMotivo.Caption = "Motivo"
+        Me.ColMotivo.FieldName = "Motivo"
+        Me.ColMotivo.Name = "ColMotivo"
+        Me.ColMotivo.OptionsColumn.AllowEdit = False
+        Me.ColMotivo.OptionsColumn.AllowFocus = False
+        Me.ColMotivo.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColMotivo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColMotivo.OptionsColumn.ReadOnly = True
+        Me.ColMotivo.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColMotivo.Visible = True
+        Me.ColMotivo.VisibleIndex = 8
+        Me.ColMotivo.Width = 153
+        '
+        'ColHoraExclusao
+        '
+        Me.ColHoraExclusao.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColHoraExclusao.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColHoraExclusao.AppearanceCell.Options.UseFont = True
+        Me.ColHoraExclusao.AppearanceCell.Options.UseForeColor = True
+        Me.ColHoraExclusao.AppearanceCell.Options.UseTextOptions = True
+        Me.ColHoraExclusao.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.ColHoraExclusao.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColHoraExclusao.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColHoraExclusao.AppearanceHeader.Options.UseFont = True
+        Me.ColHoraExclusao.AppearanceHeader.Options.UseForeColor = True
+        Me.ColHoraExclusao.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColHoraExclusao.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.ColHoraExclusao.Caption = "Hora"
+        Me.ColHoraExclusao.DisplayFormat.FormatString = "t"
+        Me.ColHoraExclusao.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.ColHoraExclusao.FieldName = "Data/Hora Exclusão"
+        Me.ColHoraExclusao.GroupFormat.FormatString = "t"
+        Me.ColHoraExclusao.GroupFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.ColHoraExclusao.Name = "ColHoraExclusao"
+        Me.ColHoraExclusao.OptionsColumn.AllowEdit = False
+        Me.ColHoraExclusao.OptionsColumn.AllowFocus = False
+        Me.ColHoraExclusao.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColHoraExclusao.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColHoraExclusao.OptionsColumn.ReadOnly = True
+        Me.ColHoraExclusao.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColHoraExclusao.Visible = True
+        Me.ColHoraExclusao.VisibleIndex = 0
+        Me.ColHoraExclusao.Width = 118
+        '
+        'ColMesa
+        '
+        Me.ColMesa.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColMesa.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColMesa.AppearanceCell.Options.UseFont = True
+        Me.ColMesa.AppearanceCell.Options.UseForeColor = True
+        Me.ColMesa.AppearanceCell.Options.UseTextOptions = True
+        Me.ColMesa.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColMesa.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColMesa.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColMesa.AppearanceHeader.Options.UseFont = True
+        Me.ColMesa.AppearanceHeader.Options.UseForeColor = True
+        Me.ColMesa.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColMesa.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColMesa.Caption = "Mesa"
+        Me.ColMesa.FieldName = "Mesa"
+        Me.ColMesa.Name = "ColMesa"
+        Me.ColMesa.OptionsColumn.AllowEdit = False
+        Me.ColMesa.OptionsColumn.AllowFocus = False
+        Me.ColMesa.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColMesa.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColMesa.OptionsColumn.FixedWidth = True
+        Me.ColMesa.OptionsColumn.ReadOnly = True
+        Me.ColMesa.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColMesa.Visible = True
+        Me.ColMesa.VisibleIndex = 2
+        Me.ColMesa.Width = 83
+        '
+        'ColAtendente
+        '
+        Me.ColAtendente.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColAtendente.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColAtendente.AppearanceCell.Options.UseFont = True
+        Me.ColAtendente.AppearanceCell.Options.UseForeColor = True
+        Me.ColAtendente.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColAtendente.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.ColAtendente.AppearanceHeader.Options.UseFont = True
+        Me.ColAtendente.AppearanceHeader.Options.UseForeColor = True
+        Me.ColAtendente.Caption = "Atendente"
+        Me.ColAtendente.FieldName = "Atendente"
+        Me.ColAtendente.Name = "ColAtendente"
+        Me.ColAtendente.OptionsColumn.AllowEdit = False
+        Me.ColAtendente.OptionsColumn.ReadOnly = True
+        Me.ColAtendente.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.ColAtendente.Visible = True
+        Me.ColAtendente.VisibleIndex = 10
+        Me.ColAtendente.Width = 139
+        '
+        'RepositoryItemCalcEdit2
+        '
+        Me.RepositoryItemCalcEdit2.AutoHeight = False
+        Me.RepositoryItemCalcEdit2.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemCalcEdit2.Name = "RepositoryItemCalcEdit2"
+        '
+        'RepositoryItemLookUpEdit1
+        '
+        Me.RepositoryItemLookUpEdit1.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.RepositoryItemLookUpEdit1.Appearance.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.Appearance.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.Appearance.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AutoHeight = False
+        Me.RepositoryItemLookUpEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemLookUpEdit1.CaseSensitiveSearch = True
+        Me.RepositoryItemLookUpEdit1.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.RepositoryItemLookUpEdit1.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Código Conta", "Código", 10, DevExpress.Utils.FormatType.None, "", False, DevExpress.Utils.HorzAlignment.[Default]), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Nome Conta", "Conta", 25, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.[Default], DevExpress.Data.ColumnSortOrder.Ascending)})
+        Me.RepositoryItemLookUpEdit1.Name = "RepositoryItemLookUpEdit1"
+        Me.RepositoryItemLookUpEdit1.NullText = ""
+        Me.RepositoryItemLookUpEdit1.PopupBorderStyle = DevExpress.XtraEditors.Controls.PopupBorderStyles.Simple
+        Me.RepositoryItemLookUpEdit1.ValidateOnEnterKey = True
+        '
+        'GridView3
+        '
+        Me.GridView3.GridControl = Me.GridControl1
+        Me.GridView3.Name = "GridView3"
+        '
+        'StiOutlookBarInfosProdutos
+        '
+        Me.StiOutlookBarInfosProdutos.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.StiOutlookBarInfosProdutos.AutoScroll = True
+        Me.StiOutlookBarInfosProdutos.BackColor = System.Drawing.Color.White
+        Me.StiOutlookBarInfosProdutos.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.StiOutlookBarInfosProdutos.Controls.Add(Me.OutlookPanelLojas)
+        Me.StiOutlookBarInfosProdutos.Controls.Add(Me.OutlookPanelPeriodo)
+        Me.StiOutlookBarInfosProdutos.Location = New System.Drawing.Point(737, 38)
+        Me.StiOutlookBarInfosProdutos.Name = "StiOutlookBarInfosProdutos"
+        Me.StiOutlookBarInfosProdutos.Size = New System.Drawing.Size(272, 672)
+        Me.StiOutlookBarInfosProdutos.TabIndex = 441
+        '
+        'OutlookPanelLojas
+        '
+        Me.OutlookPanelLojas.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.OutlookPanelLojas.Collapsed = True
+        Me.OutlookPanelLojas.Controls.Add(Me.btMarcarTodos)
+        Me.OutlookPanelLojas.Controls.Add(Me.GridControlLojas)
+        Me.OutlookPanelLojas.Location = New System.Drawing.Point(0, 80)
+        Me.OutlookPanelLojas.Name = "OutlookPanelLojas"
+        Me.OutlookPanelLojas.Padding = New System.Windows.Forms.Padding(2, 22, 2, 2)
+        Me.OutlookPanelLojas.Size = New System.Drawing.Size(270, 584)
+        Me.OutlookPanelLojas.TabIndex = 2
+        Me.OutlookPanelLojas.Text = "Lojas"
+        '
+        'btMarcarTodos
+        '
+        Me.btMarcarTodos.BackColor = System.Drawing.Color.Transparent
+        Me.btMarcarTodos.Image = Nothing
+        Me.btMarcarTodos.Location = New System.Drawing.Point(150, 28)
+        Me.btMarcarTodos.Name = "btMarcarTodos"
+        Me.btMarcarTodos.Size = New System.Drawing.Size(112, 22)
+        Me.btMarcarTodos.TabIndex = 0
+        Me.btMarcarTodos.Text = "Marcar Todas"
+        Me.btMarcarTodos.UseVisualStyleBackColor = False
+        '
+        'GridControlLojas
+        '
+        Me.GridControlLojas.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControlLojas.Location = New System.Drawing.Point(8, 56)
+        Me.GridControlLojas.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControlLojas.MainView = Me.GridView5
+        Me.GridControlLojas.Name = "GridControlLojas"
+        Me.GridControlLojas.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageComboBox3})
+        Me.GridControlLojas.Size = New System.Drawing.Size(254, 518)
+        Me.GridControlLojas.TabIndex = 1
+        Me.GridControlLojas.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView5, Me.GridView6})
+        '
+        'GridView5
+        '
+        Me.GridView5.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView5.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(247, 251, 255)
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(154, 190, 243)
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(247, 251, 255)
+        Me.GridView5.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView5.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView5.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(231, 242, 254)
+        Me.GridView5.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView5.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView5.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(62, 109, 185)
+        Me.GridView5.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(59, 97, 156)
+        Me.GridView5.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView5.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(49, 106, 197)
+        Me.GridView5.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView5.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView5.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView5.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView5.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView5.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView5.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(62, 109, 185)
+        Me.GridView5.Appearance.GroupPanel.ForeColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView5.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView5.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridView5.Appearance.GroupRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView5.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView5.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(106, 153, 228)
+        Me.GridView5.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(208, 224, 251)
+        Me.GridView5.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(99, 127, 196)
+        Me.GridView5.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView5.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.OddRow.Options.UseFont = True
+        Me.GridView5.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(249, 252, 255)
+        Me.GridView5.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(88, 129, 185)
+        Me.GridView5.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView5.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView5.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.Row.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridView5.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.Row.Options.UseBackColor = True
+        Me.GridView5.Appearance.Row.Options.UseFont = True
+        Me.GridView5.Appearance.Row.Options.UseForeColor = True
+        Me.GridView5.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView5.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(69, 126, 217)
+        Me.GridView5.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(99, 127, 196)
+        Me.GridView5.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView5.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView5.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn2, Me.GridColumn3, Me.GridColumn4, Me.GridColumn5, Me.GridColumn6})
+        Me.GridView5.CustomizationFormBounds = New System.Drawing.Rectangle(592, 337, 208, 154)
+        Me.GridView5.GridControl = Me.GridControlLojas
+        Me.GridView5.GroupCount = 2
+        Me.GridView5.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.Hidden
+        Me.GridView5.GroupPanelText = "Arraste a coluna para agrupar"
+        Me.GridView5.GroupRowHeight = 0
+        Me.GridView5.Name = "GridView5"
+        Me.GridView5.OptionsBehavior.AllowIncrementalSearch = True
+        Me.GridView5.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView5.OptionsNavigation.UseTabKey = False
+        Me.GridView5.OptionsPrint.PrintDetails = True
+        Me.GridView5.OptionsPrint.PrintFilterInfo = True
+        Me.GridView5.OptionsPrint.PrintPreview = True
+        Me.GridView5.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView5.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView5.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView5.OptionsView.ShowIndicator = False
+        Me.GridView5.PaintStyleName = "Style3D"
+        Me.GridView5.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn6, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn5, DevExpress.Data.ColumnSortOrder.Ascending)})
+        '
+        'GridColumn2
+        '
+        Me.GridColumn2.Caption = "X"
+        Me.GridColumn2.FieldName = "Marcar"
+        Me.GridColumn2.Name = "GridColumn2"
+        Me.GridColumn2.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn2.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn2.Visible = True
+        Me.GridColumn2.VisibleIndex = 0
+        Me.GridColumn2.Width = 105
+        '
+        'GridColumn3
+        '
+        Me.GridColumn3.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn3.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn3.Caption = "Cód."
+        Me.GridColumn3.FieldName = "Código Loja"
+        Me.GridColumn3.Name = "GridColumn3"
+        Me.GridColumn3.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn3.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn3.OptionsColumn.ReadOnly = True
+        Me.GridColumn3.Visible = True
+        Me.GridColumn3.VisibleIndex = 1
+        Me.GridColumn3.Width = 225
+        '
+        'GridColumn4
+        '
+        Me.GridColumn4.Caption = "Loja"
+        Me.GridColumn4.FieldName = "Nome Loja"
+        Me.GridColumn4.Name = "GridColumn4"
+        Me.GridColumn4.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn4.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn4.OptionsColumn.ReadOnly = True
+        Me.GridColumn4.Visible = True
+        Me.GridColumn4.VisibleIndex = 2
+        Me.GridColumn4.Width = 513
+        '
+        'GridColumn5
+        '
+        Me.GridColumn5.Caption = "Cidade"
+        Me.GridColumn5.FieldName = "Cidade"
+        Me.GridColumn5.Name = "GridColumn5"
+        Me.GridColumn5.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn5.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn5.OptionsColumn.ReadOnly = True
+        Me.GridColumn5.Visible = True
+        Me.GridColumn5.VisibleIndex = 3
+        Me.GridColumn5.Width = 55
+        '
+        'GridColumn6
+        '
+        Me.GridColumn6.Caption = "UF"
+        Me.GridColumn6.FieldName = "Estado"
+        Me.GridColumn6.Name = "GridColumn6"
+        Me.GridColumn6.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn6.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn6.OptionsColumn.ReadOnly = True
+        Me.GridColumn6.Visible = True
+        Me.GridColumn6.VisibleIndex = 4
+        Me.GridColumn6.Width = 24
+        '
+        'RepositoryItemImageComboBox3
+        '
+        Me.RepositoryItemImageComboBox3.AutoHeight = False
+        Me.RepositoryItemImageComboBox3.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageComboBox3.Items.AddRange(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() {New DevExpress.XtraEditors.Controls.ImageComboBoxItem("", True, 1)})
+        Me.RepositoryItemImageComboBox3.Name = "RepositoryItemImageComboBox3"
+        '
+        'GridView6
+        '
+        Me.GridView6.GridControl = Me.GridControlLojas
+        Me.GridView6.Name = "GridView6"
+        '
+        'OutlookPanelPeriodo
+        '
+        Me.OutlookPanelPeriodo.Collapsed = True
+        Me.OutlookPanelPeriodo.Controls.Add(Me.txtDataFim)
+        Me.OutlookPanelPeriodo.Controls.Add(Me.txtDataInicio)
+        Me.OutlookPanelPeriodo.Controls.Add(Me.Label2)
+        Me.OutlookPanelPeriodo.Controls.Add(Me.btFiltrar)
+        Me.OutlookPanelPeriodo.Controls.Add(Me.Label1)
+        Me.OutlookPanelPeriodo.Dock = System.Windows.Forms.DockStyle.Top
+        Me.OutlookPanelPeriodo.Location = New System.Drawing.Point(0, 0)
+        Me.OutlookPanelPeriodo.Name = "OutlookPanelPeriodo"
+        Me.OutlookPanelPeriodo.Padding = New System.Windows.Forms.Padding(2, 22, 2, 2)
+        Me.OutlookPanelPeriodo.Size = New System.Drawing.Size(270, 73)
+        Me.OutlookPanelPeriodo.TabIndex = 0
+        Me.OutlookPanelPeriodo.Text = "Período"
+        '
+        'txtDataFim
+        '
+        Me.txtDataFim.EditValue = New Date(2005, 10, 24, 0, 0, 0, 0)
+        Me.txtDataFim.EnterMoveNextControl = True
+        Me.txtDataFim.Location = New System.Drawing.Point(110, 43)
+        Me.txtDataFim.Name = "txtDataFim"
+        Me.txtDataFim.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[False]
+        Me.txtDataFim.Properties.Appearance.BorderColor = System.Drawing.SystemColors.Control
+        Me.txtDataFim.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataFim.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataFim.Properties.Appearance.Options.UseBorderColor = True
+        Me.txtDataFim.Properties.Appearance.Options.UseFont = True
+        Me.txtDataFim.Properties.Appearance.Options.UseForeColor = True
+        Me.txtDataFim.Properties.AppearanceDisabled.BackColor = System.Drawing.Color.White
+        Me.txtDataFim.Properties.AppearanceDisabled.BackColor2 = System.Drawing.Color.White
+        Me.txtDataFim.Properties.AppearanceDisabled.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataFim.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataFim.Properties.AppearanceDisabled.Options.UseBackColor = True
+        Me.txtDataFim.Properties.AppearanceDisabled.Options.UseFont = True
+        Me.txtDataFim.Properties.AppearanceDisabled.Options.UseForeColor = True
+        Me.txtDataFim.Properties.AppearanceFocused.BackColor = System.Drawing.SystemColors.Info
+        Me.txtDataFim.Properties.AppearanceFocused.BackColor2 = System.Drawing.SystemColors.Info
+        Me.txtDataFim.Properties.AppearanceFocused.BorderColor = System.Drawing.SystemColors.Highlight
+        Me.txtDataFim.Properties.AppearanceFocused.Options.UseBackColor = True
+        Me.txtDataFim.Properties.AppearanceFocused.Options.UseBorderColor = True
+        Me.txtDataFim.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.txtDataFim.Properties.Mask.BeepOnError = True
+        Me.txtDataFim.Properties.ValidateOnEnterKey = True
+        Me.txtDataFim.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.txtDataFim.Size = New System.Drawing.Size(88, 20)
+        Me.txtDataFim.TabIndex = 1
+        '
+        'txtDataInicio
+        '
+        Me.txtDataInicio.EditValue = New Date(2005, 10, 24, 0, 0, 0, 0)
+        Me.txtDataInicio.EnterMoveNextControl = True
+        Me.txtDataInicio.Location = New System.Drawing.Point(8, 43)
+        Me.txtDataInicio.Name = "txtDataInicio"
+        Me.txtDataInicio.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[False]
+        Me.txtDataInicio.Properties.Appearance.BorderColor = System.Drawing.SystemColors.Control
+        Me.txtDataInicio.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataInicio.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataInicio.Properties.Appearance.Options.UseBorderColor = True
+        Me.txtDataInicio.Properties.Appearance.Options.UseFont = True
+        Me.txtDataInicio.Properties.Appearance.Options.UseForeColor = True
+        Me.txtDataInicio.Properties.AppearanceDisabled.BackColor = System.Drawing.Color.White
+        Me.txtDataInicio.Properties.AppearanceDisabled.BackColor2 = System.Drawing.Color.White
+        Me.txtDataInicio.Properties.AppearanceDisabled.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataInicio.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataInicio.Properties.AppearanceDisabled.Options.UseBackColor = True
+        Me.txtDataInicio.Properties.AppearanceDisabled.Options.UseFont = True
+        Me.txtDataInicio.Properties.AppearanceDisabled.Options.UseForeColor = True
+        Me.txtDataInicio.Properties.AppearanceFocused.BackColor = System.Drawing.SystemColors.Info
+        Me.txtDataInicio.Properties.AppearanceFocused.BackColor2 = System.Drawing.SystemColors.Info
+        Me.txtDataInicio.Properties.AppearanceFocused.BorderColor = System.Drawing.SystemColors.Highlight
+        Me.txtDataInicio.Properties.AppearanceFocused.Options.UseBackColor = True
+        Me.txtDataInicio.Properties.AppearanceFocused.Options.UseBorderColor = True
+        Me.txtDataInicio.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.txtDataInicio.Properties.Mask.BeepOnError = True
+        Me.txtDataInicio.Properties.ValidateOnEnterKey = True
+        Me.txtDataInicio.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.txtDataInicio.Size = New System.Drawing.Size(88, 20)
+        Me.txtDataInicio.TabIndex = 0
+        '
+        'Label2
+        '
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.Location = New System.Drawing.Point(109, 27)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(35, 16)
+        Me.Label2.TabIndex = 7
+        Me.Label2.Text = "Fim"
+        '
+        'btFiltrar
+        '
+        Me.btFiltrar.BackColor = System.Drawing.Color.Transparent
+        Me.btFiltrar.Image = Nothing
+        Me.btFiltrar.Location = New System.Drawing.Point(210, 41)
+        Me.btFiltrar.Name = "btFiltrar"
+        Me.btFiltrar.Size = New System.Drawing.Size(48, 22)
+        Me.btFiltrar.TabIndex = 2
+        Me.btFiltrar.Text = "Filtrar"
+        Me.btFiltrar.UseVisualStyleBackColor = False
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Location = New System.Drawing.Point(8, 27)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(32, 16)
+        Me.Label1.TabIndex = 6
+        Me.Label1.Text = "Início"
+        '
+        'lblAguarde
+        '
+        Me.lblAguarde.Appearance.BackColor = System.Drawing.Color.LimeGreen
+        Me.lblAguarde.Appearance.BackColor2 = System.Drawing.Color.Green
+        Me.lblAguarde.Appearance.Font = New System.Drawing.Font("Arial", 16.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.lblAguarde.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        Me.lblAguarde.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblAguarde.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.lblAguarde.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.lblAguarde.Location = New System.Drawing.Point(317, 259)
+        Me.lblAguarde.Name = "lblAguarde"
+        Me.lblAguarde.Size = New System.Drawing.Size(384, 51)
+        Me.lblAguarde.TabIndex = 504
+        Me.lblAguarde.Text = "Aguarde, consultando servidor"
+        Me.lblAguarde.Visible = False
+        '
+        'lblRodape
+        '
+        Me.lblRodape.Appearance.BackColor = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.lblRodape.Appearance.BackColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.lblRodape.Appearance.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.lblRodape.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.lblRodape.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblRodape.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.lblRodape.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.lblRodape.Location = New System.Drawing.Point(0, 719)
+        Me.lblRodape.Name = "lblRodape"
+        Me.lblRodape.Size = New System.Drawing.Size(1018, 17)
+        Me.lblRodape.TabIndex = 505
+        Me.lblRodape.Text = "F2 - Imprime"
+        '
+        'imlMenu
+        '
+        Me.imlMenu.ImageStream = CType(resources.GetObject("imlMenu.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imlMenu.TransparentColor = System.Drawing.Color.Transparent
+        Me.imlMenu.Images.SetKeyName(0, "79.bmp")
+        Me.imlMenu.Images.SetKeyName(1, "PbMenuExportar.Image.jpg")
+        Me.imlMenu.Images.SetKeyName(2, "PbMenuImpressos.Image.gif")
+        Me.imlMenu.Images.SetKeyName(3, "PbMenuExportarExcel.SidebarImage.jpg")
+        Me.imlMenu.Images.SetKeyName(4, "PbMenuExportarHtml.SidebarImage.jpg")
+        Me.imlMenu.Images.SetKeyName(5, "PbMenuExportarTXT.SidebarImage.jpg")
+        '
+        'dlfMenu
+        '
+        Me.dlfMenu.LookAndFeel.SkinName = "TaldaviaMisterChefSkindefault"
+        '
+        'bmrMenu
+        '
+        Me.bmrMenu.AllowShowToolbarsPopup = False
+        Me.bmrMenu.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.barMenu})
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl1)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl2)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl3)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl4)
+        Me.bmrMenu.DockWindowTabFont = New System.Drawing.Font("Arial", 8.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bmrMenu.Form = Me
+        Me.bmrMenu.Images = Me.imlMenu
+        Me.bmrMenu.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnFim, Me.btnOk, Me.btnMenuExportar, Me.btnMenuImprimir, Me.btnMenuImprimeProdutos, Me.btnExportarExcel, Me.btnExportarHtml, Me.btnExportarTXT})
+        Me.bmrMenu.LargeImages = Me.imlMenu
+        Me.bmrMenu.MaxItemId = 70
+        Me.bmrMenu.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageEdit1, Me.RepositoryItemTextEdit3})
+        Me.bmrMenu.ShowCloseButton = True
+        '
+        'barMenu
+        '
+        Me.barMenu.BarAppearance.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.barMenu.BarAppearance.Normal.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.barMenu.BarAppearance.Normal.Options.UseForeColor = True
+        Me.barMenu.BarItemHorzIndent = 8
+        Me.barMenu.BarItemVertIndent = 1
+        Me.barMenu.BarName = "Tools"
+        Me.barMenu.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Top
+        Me.barMenu.DockCol = 0
+        Me.barMenu.DockRow = 0
+        Me.barMenu.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.barMenu.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuImprimir), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportar), New DevExpress.XtraBars.LinkPersistInfo(Me.btnFim)})
+        Me.barMenu.OptionsBar.AllowQuickCustomization = False
+        Me.barMenu.OptionsBar.DrawDragBorder = False
+        Me.barMenu.OptionsBar.MultiLine = True
+        Me.barMenu.OptionsBar.UseWholeRow = True
+        Me.barMenu.Text = "Tools"
+        '
+        'btnMenuImprimir
+        '
+        Me.btnMenuImprimir.Caption = "&Imprimir"
+        Me.btnMenuImprimir.Id = 33
+        Me.btnMenuImprimir.ImageIndex = 2
+        Me.btnMenuImprimir.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuImprimeProdutos)})
+        Me.btnMenuImprimir.Name = "btnMenuImprimir"
+        Me.btnMenuImprimir.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'btnMenuImprimeProdutos
+        '
+        Me.btnMenuImprimeProdutos.Caption = "Imprime"
+        Me.btnMenuImprimeProdutos.Id = 52
+        Me.btnMenuImprimeProdutos.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F2)
+        Me.btnMenuImprimeProdutos.Name = "btnMenuImprimeProdutos"
+        '
+        'btnMenuExportar
+        '
+        Me.btnMenuExportar.Caption = "&Exportar"
+        Me.btnMenuExportar.Id = 32
+        Me.btnMenuExportar.ImageIndex = 1
+        Me.btnMenuExportar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnExportarExcel), New DevExpress.XtraBars.LinkPersistInfo(Me.btnExportarHtml), New DevExpress.XtraBars.LinkPersistInfo(Me.btnExportarTXT)})
+        Me.btnMenuExportar.Name = "btnMenuExportar"
+        Me.btnMenuExportar.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'btnExportarExcel
+        '
+        Me.btnExportarExcel.Caption = "Excel"
+        Me.btnExportarExcel.Id = 67
+        Me.btnExportarExcel.ImageIndex = 3
+        Me.btnExportarExcel.Name = "btnExportarExcel"
+        '
+        'btnExportarHtml
+        '
+        Me.btnExportarHtml.Caption = "Html"
+        Me.btnExportarHtml.Id = 68
+        Me.btnExportarHtml.ImageIndex = 4
+        Me.btnExportarHtml.Name = "btnExportarHtml"
+        '
+        'btnExportarTXT
+        '
+        Me.btnExportarTXT.Caption = "Texto"
+        Me.btnExportarTXT.Id = 69
+        Me.btnExportarTXT.ImageIndex = 5
+        Me.btnExportarTXT.Name = "btnExportarTXT"
+        '
+        'btnFim
+        '
+        Me.btnFim.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.btnFim.Caption = "&Fim"
+        Me.btnFim.Id = 18
+        Me.btnFim.ImageIndex = 0
+        Me.btnFim.Name = "btnFim"
+        Me.btnFim.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'BarDockControl1
+        '
+        Me.BarDockControl1.CausesValidation = False
+        Me.BarDockControl1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.BarDockControl1.Location = New System.Drawing.Point(0, 0)
+        Me.BarDockControl1.Size = New System.Drawing.Size(1018, 37)
+        '
+        'BarDockControl2
+        '
+        Me.BarDockControl2.CausesValidation = False
+        Me.BarDockControl2.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.BarDockControl2.Location = New System.Drawing.Point(0, 736)
+        Me.BarDockControl2.Size = New System.Drawing.Size(1018, 0)
+        '
+        'BarDockControl3
+        '
+        Me.BarDockControl3.CausesValidation = False
+        Me.BarDockControl3.Dock = System.Windows.Forms.DockStyle.Left
+        Me.BarDockControl3.Location = New System.Drawing.Point(0, 37)
+        Me.BarDockControl3.Size = New System.Drawing.Size(0, 699)
+        '
+        'BarDockControl4
+        '
+        Me.BarDockControl4.CausesValidation = False
+        Me.BarDockControl4.Dock = System.Windows.Forms.DockStyle.Right
+        Me.BarDockControl4.Location = New System.Drawing.Point(1018, 37)
+        Me.BarDockControl4.Size = New System.Drawing.Size(0, 699)
+        '
+        'btnOk
+        '
+        Me.btnOk.Caption = "Ok"
+        Me.btnOk.Id = 24
+        Me.btnOk.Name = "btnOk"
+        '
+        'RepositoryItemImageEdit1
+        '
+        Me.RepositoryItemImageEdit1.AutoHeight = False
+        Me.RepositoryItemImageEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageEdit1.Name = "RepositoryItemImageEdit1"
+        '
+        'RepositoryItemTextEdit3
+        '
+        Me.RepositoryItemTextEdit3.AutoHeight = False
+        Me.RepositoryItemTextEdit3.Name = "RepositoryItemTextEdit3"
+        '
+        'FRM_RelatorioProdutosCancelados
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(166, 198, 239)
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(1018, 736)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.lblRodape)
+        Me.Controls.Add(Me.lblAguarde)
+        Me.Controls.Add(Me.StiOutlookBarInfosProdutos)
+        Me.Controls.Add(Me.PanelControl1)
+        Me.Controls.Add(Me.BarDockControl3)
+        Me.Controls.Add(Me.BarDockControl4)
+        Me.Controls.Add(Me.BarDockControl2)
+        Me.Controls.Add(Me.BarDockControl1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FRM_RelatorioProdutosCancelados"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = ":: Relatórios de Produtos Cancelados ::"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl1.ResumeLayout(False)
+        Me.PanelControl1.PerformLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCalcEdit2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.StiOutlookBarInfosProdutos.ResumeLayout(False)
+        Me.OutlookPanelLojas.ResumeLayout(False)
+        CType(Me.GridControlLojas, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageComboBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView6, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.OutlookPanelPeriodo.ResumeLayout(False)
+        CType(Me.txtDataFim.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataFim.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataInicio.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataInicio.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemTextEdit3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents ColCodigo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColProduto As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemCalcEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents StiOutlookBarInfosProdutos As Stimulsoft.Controls.StiOutlookBar
+    Friend WithEvents OutlookPanelLojas As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents btMarcarTodos As Stimulsoft.Controls.StiButton
+    Friend WithEvents OutlookPanelPeriodo As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btFiltrar As Stimulsoft.Controls.StiButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GridControlLojas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemImageComboBox3 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ColQuantidade As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents txtDataInicio As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtDataFim As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents ColOperador As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColSequencia As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColSituacao As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColMotivo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColHoraExclusao As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColDataCaixa As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColMesa As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColPeriodo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColCupom As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColAtendente As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColPreco As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColTotal As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents lblAguarde As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblRodape As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents imlMenu As System.Windows.Forms.ImageList
+    Friend WithEvents dlfMenu As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager
+    Friend WithEvents barMenu As DevExpress.XtraBars.Bar
+    Friend WithEvents btnMenuImprimir As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuImprimeProdutos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportar As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnExportarExcel As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExportarHtml As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExportarTXT As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFim As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl2 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl4 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents btnOk As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemImageEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemImageEdit
+    Friend WithEvents RepositoryItemTextEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+End Class

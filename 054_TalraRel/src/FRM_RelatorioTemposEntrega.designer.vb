@@ -1,0 +1,53 @@
+Partial Class FRM_RelatorioTemposEntrega
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents RepositoryItemLookUpEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents StiOutlookBarInfosProdutos As Stimulsoft.Controls.StiOutlookBar
+    Friend WithEvents OutlookPanelLojas As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents btMarcarTodos As Stimulsoft.Controls.StiButton
+    Friend WithEvents OutlookPanelPeriodo As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btFiltrar As Stimulsoft.Controls.StiButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GridControlLojas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemImageComboBox3 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents txtDataInicio As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtDataFim As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ChkSalao As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ChkEntrega As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ColBairro As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColEntregaTotal As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColEntregaViagem As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColViagemIda As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColViagemIdaVolta As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColPreparo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColCombinado As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColDiferenca As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn7 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn8 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn9 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn10 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn11 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn12 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn13 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemCalcEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents ColunaCod As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColEntregador As DevExpress.XtraGrid.Columns.GridColumn
+End Class

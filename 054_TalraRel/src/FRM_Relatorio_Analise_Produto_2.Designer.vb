@@ -1,0 +1,51 @@
+Partial Class FRM_Relatorio_Analise_Produto_2
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents imlMenu As System.Windows.Forms.ImageList
+    Friend WithEvents dlfMenu As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager
+    Friend WithEvents barMenu As DevExpress.XtraBars.Bar
+    Friend WithEvents btnMenuOperacoes As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnFim As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl2 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl4 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents RepositoryItemImageEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemImageEdit
+    Friend WithEvents RepositoryItemTextEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents lblAguarde As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblRodape As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnMenuEscolheProduto As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuImprime As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuImprimeInventario As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuImprimeCompra As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuImprimeSaida As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuImprimeVendaDireta As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuImprimeVendaComposicao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuImprimeTransferenciaEstoqueSaida As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuImprimeTransferenciaEstoqueEntrada As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuImprimeTransferenciaLojaSaida As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuImprimeTransferenciaLojaEntrada As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportar As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuExportaInventario As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuExportaInventarioExcel As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaInventarioHtml As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaInventarioTXT As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaCompra As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuExportaCompraExcel As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaCompraHtml As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaCompraTXT As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaSaida As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuExportaSaidaExcel As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaSaidaHtml As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaSaidaTXT As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaVendaDireta As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuExportaVendaDiretaExcel As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaVendaDiretaHtml As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaVendaDiretaTXT As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaVendaComposicao As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuExportaVendaComposicaoExcel As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaVendaComposicaoHtml As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaVendaComposicaoTXT As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaTransferenciaEstoqueSaida As DevExpress.XtraBars.BarSubItem
+End Class

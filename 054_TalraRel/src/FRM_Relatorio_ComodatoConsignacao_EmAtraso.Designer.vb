@@ -1,0 +1,915 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FRM_Relatorio_ComodatoConsignacao_EmAtraso
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents btFiltrar As Stimulsoft.Controls.StiButton
+    Friend WithEvents StiOutlookBarInfosProdutos As Stimulsoft.Controls.StiOutlookBar
+    Friend WithEvents OutlookPanelFiltro As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents RepositoryItemLookUpEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents NOME As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PEDIDO As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DIAS As DevExpress.XtraGrid.Columns.GridColumn
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim GridLevelNode1 As DevExpress.XtraGrid.GridLevelNode = New DevExpress.XtraGrid.GridLevelNode()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Relatorio_ComodatoConsignacao_EmAtraso))
+        Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.GridControl2 = New DevExpress.XtraGrid.GridControl()
+        Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.NOME = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.PEDIDO = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.DIAS = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemCalcEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit()
+        Me.RepositoryItemLookUpEdit2 = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit()
+        Me.GridView4 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.OutlookPanelFiltro = New Stimulsoft.Controls.StiOutlookPanel()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.chkNaoDevolvidos = New DevExpress.XtraEditors.CheckEdit()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.txtNomeProduto = New Controles.TextoNumerico()
+        Me.txtCodigo = New Controles.TextoNumerico()
+        Me.txtDataFim = New DevExpress.XtraEditors.DateEdit()
+        Me.txtDataInicio = New DevExpress.XtraEditors.DateEdit()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.btFiltrar = New Stimulsoft.Controls.StiButton()
+        Me.StiOutlookBarInfosProdutos = New Stimulsoft.Controls.StiOutlookBar()
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.barMenu = New DevExpress.XtraBars.Bar()
+        Me.cboMenuOperacoes = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuImprime = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExporta = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuExportaExcel = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportaHTML = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportaTXT = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnFim = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarDockControl1 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl2 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl3 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl4 = New DevExpress.XtraBars.BarDockControl()
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        Me.RepositoryItemImageEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemImageEdit()
+        Me.RepositoryItemTextEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.lblAguarde = New DevExpress.XtraEditors.LabelControl()
+        Me.lblRodape = New DevExpress.XtraEditors.LabelControl()
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl1.SuspendLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCalcEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemLookUpEdit2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView4, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.OutlookPanelFiltro.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        CType(Me.chkNaoDevolvidos.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataFim.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataFim.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataInicio.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataInicio.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.StiOutlookBarInfosProdutos.SuspendLayout()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemTextEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PanelControl1
+        '
+        Me.PanelControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PanelControl1.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.PanelControl1.Appearance.Options.UseBackColor = True
+        Me.PanelControl1.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.PanelControl1.Controls.Add(Me.PictureBox1)
+        Me.PanelControl1.Controls.Add(Me.GridControl2)
+        Me.PanelControl1.Location = New System.Drawing.Point(8, 43)
+        Me.PanelControl1.Name = "PanelControl1"
+        Me.PanelControl1.Size = New System.Drawing.Size(720, 625)
+        Me.PanelControl1.TabIndex = 459
+        Me.PanelControl1.TabStop = True
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(208, 368)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(285, 33)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox1.TabIndex = 447
+        Me.PictureBox1.TabStop = False
+        Me.PictureBox1.Visible = False
+        '
+        'GridControl2
+        '
+        Me.GridControl2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        GridLevelNode1.RelationName = "Level1"
+        Me.GridControl2.LevelTree.Nodes.AddRange(New DevExpress.XtraGrid.GridLevelNode() {GridLevelNode1})
+        Me.GridControl2.Location = New System.Drawing.Point(8, 8)
+        Me.GridControl2.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControl2.MainView = Me.GridView1
+        Me.GridControl2.Name = "GridControl2"
+        Me.GridControl2.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCalcEdit1, Me.RepositoryItemLookUpEdit2})
+        Me.GridControl2.Size = New System.Drawing.Size(702, 601)
+        Me.GridControl2.TabIndex = 446
+        Me.GridControl2.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView1, Me.GridView4})
+        '
+        'GridView1
+        '
+        Me.GridView1.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView1.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView1.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView1.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView1.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView1.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(154, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.GridView1.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView1.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView1.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView1.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView1.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView1.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView1.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView1.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView1.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView1.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView1.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView1.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView1.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView1.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView1.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(59, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(156, Byte), Integer))
+        Me.GridView1.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView1.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView1.Appearance.FocusedCell.Options.UseFont = True
+        Me.GridView1.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView1.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView1.Appearance.FocusedRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.FocusedRow.Options.UseFont = True
+        Me.GridView1.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView1.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.FooterPanel.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView1.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView1.Appearance.FooterPanel.Options.UseFont = True
+        Me.GridView1.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView1.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView1.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView1.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView1.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView1.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView1.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView1.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView1.Appearance.GroupFooter.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView1.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView1.Appearance.GroupFooter.Options.UseFont = True
+        Me.GridView1.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView1.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView1.Appearance.GroupPanel.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView1.Appearance.GroupPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView1.Appearance.GroupPanel.Options.UseFont = True
+        Me.GridView1.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView1.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView1.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView1.Appearance.GroupRow.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.GroupRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView1.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView1.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView1.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView1.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView1.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView1.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView1.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView1.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView1.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.GridView1.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView1.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView1.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView1.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.OddRow.Options.UseFont = True
+        Me.GridView1.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView1.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(88, Byte), Integer), CType(CType(129, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView1.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView1.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView1.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.Row.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView1.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.Row.Options.UseBackColor = True
+        Me.GridView1.Appearance.Row.Options.UseFont = True
+        Me.GridView1.Appearance.Row.Options.UseForeColor = True
+        Me.GridView1.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView1.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(69, Byte), Integer), CType(CType(126, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.GridView1.Appearance.SelectedRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.SelectedRow.Options.UseFont = True
+        Me.GridView1.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView1.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.GridView1.AppearancePrint.EvenRow.Font = New System.Drawing.Font("Arial", 6.75!)
+        Me.GridView1.AppearancePrint.EvenRow.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.EvenRow.Options.UseFont = True
+        Me.GridView1.AppearancePrint.EvenRow.Options.UseTextOptions = True
+        Me.GridView1.AppearancePrint.EvenRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView1.AppearancePrint.FilterPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.AppearancePrint.FilterPanel.Options.UseFont = True
+        Me.GridView1.AppearancePrint.FooterPanel.BackColor = System.Drawing.Color.Gainsboro
+        Me.GridView1.AppearancePrint.FooterPanel.BackColor2 = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.FooterPanel.BorderColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.FooterPanel.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.AppearancePrint.FooterPanel.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.FooterPanel.Options.UseBorderColor = True
+        Me.GridView1.AppearancePrint.FooterPanel.Options.UseFont = True
+        Me.GridView1.AppearancePrint.FooterPanel.Options.UseTextOptions = True
+        Me.GridView1.AppearancePrint.FooterPanel.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView1.AppearancePrint.GroupFooter.BackColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.GroupFooter.BackColor2 = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.GroupFooter.BorderColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.GroupFooter.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.AppearancePrint.GroupFooter.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.AppearancePrint.GroupFooter.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.GroupFooter.Options.UseBorderColor = True
+        Me.GridView1.AppearancePrint.GroupFooter.Options.UseFont = True
+        Me.GridView1.AppearancePrint.GroupFooter.Options.UseTextOptions = True
+        Me.GridView1.AppearancePrint.GroupFooter.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView1.AppearancePrint.GroupFooter.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridView1.AppearancePrint.GroupRow.BackColor = System.Drawing.Color.LightGray
+        Me.GridView1.AppearancePrint.GroupRow.BackColor2 = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.GroupRow.BorderColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.GroupRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.AppearancePrint.GroupRow.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.GroupRow.Options.UseBorderColor = True
+        Me.GridView1.AppearancePrint.GroupRow.Options.UseFont = True
+        Me.GridView1.AppearancePrint.GroupRow.Options.UseTextOptions = True
+        Me.GridView1.AppearancePrint.GroupRow.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridView1.AppearancePrint.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.GridView1.AppearancePrint.HeaderPanel.BackColor2 = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.HeaderPanel.BorderColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.AppearancePrint.HeaderPanel.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView1.AppearancePrint.HeaderPanel.Options.UseFont = True
+        Me.GridView1.AppearancePrint.Lines.BackColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.Lines.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.AppearancePrint.Lines.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.Lines.Options.UseFont = True
+        Me.GridView1.AppearancePrint.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView1.AppearancePrint.OddRow.Font = New System.Drawing.Font("Arial", 6.75!)
+        Me.GridView1.AppearancePrint.OddRow.Options.UseBackColor = True
+        Me.GridView1.AppearancePrint.OddRow.Options.UseFont = True
+        Me.GridView1.AppearancePrint.OddRow.Options.UseTextOptions = True
+        Me.GridView1.AppearancePrint.OddRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView1.AppearancePrint.Preview.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.AppearancePrint.Preview.Options.UseFont = True
+        Me.GridView1.AppearancePrint.Row.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.AppearancePrint.Row.Options.UseFont = True
+        Me.GridView1.AppearancePrint.Row.Options.UseTextOptions = True
+        Me.GridView1.AppearancePrint.Row.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView1.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.NOME, Me.PEDIDO, Me.DIAS})
+        Me.GridView1.CustomizationFormBounds = New System.Drawing.Rectangle(806, 491, 208, 154)
+        Me.GridView1.GridControl = Me.GridControl2
+        Me.GridView1.GroupPanelText = "Arraste a Coluna aqui para Agrupar."
+        Me.GridView1.GroupRowHeight = 0
+        Me.GridView1.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor Total", Nothing, "{0:n2}")})
+        Me.GridView1.Name = "GridView1"
+        Me.GridView1.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView1.OptionsNavigation.UseTabKey = False
+        Me.GridView1.OptionsPrint.PrintDetails = True
+        Me.GridView1.OptionsPrint.PrintFilterInfo = True
+        Me.GridView1.OptionsPrint.PrintPreview = True
+        Me.GridView1.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView1.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView1.OptionsView.ShowAutoFilterRow = True
+        Me.GridView1.OptionsView.ShowFooter = True
+        Me.GridView1.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView1.OptionsView.ShowIndicator = False
+        Me.GridView1.PaintStyleName = "MixedXP"
+        '
+        'NOME
+        '
+        Me.NOME.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.NOME.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.NOME.AppearanceCell.Options.UseFont = True
+        Me.NOME.AppearanceCell.Options.UseForeColor = True
+        Me.NOME.AppearanceCell.Options.UseTextOptions = True
+        Me.NOME.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.NOME.AppearanceHeader.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.NOME.AppearanceHeader.ForeColor = System.Drawing.Color.Navy
+        Me.NOME.AppearanceHeader.Options.UseFont = True
+        Me.NOME.AppearanceHeader.Options.UseForeColor = True
+        Me.NOME.AppearanceHeader.Options.UseTextOptions = True
+        Me.NOME.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.NOME.Caption = "Nome"
+        Me.NOME.FieldName = "NOME"
+        Me.NOME.Name = "NOME"
+        Me.NOME.OptionsColumn.AllowEdit = False
+        Me.NOME.OptionsColumn.AllowFocus = False
+        Me.NOME.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.NOME.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.NOME.OptionsColumn.ReadOnly = True
+        Me.NOME.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.NOME.Visible = True
+        Me.NOME.VisibleIndex = 0
+        Me.NOME.Width = 325
+        '
+        'PEDIDO
+        '
+        Me.PEDIDO.AppearanceCell.Options.UseTextOptions = True
+        Me.PEDIDO.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.PEDIDO.AppearanceHeader.Options.UseTextOptions = True
+        Me.PEDIDO.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.PEDIDO.Caption = "Pedido"
+        Me.PEDIDO.FieldName = "PEDIDO"
+        Me.PEDIDO.Name = "PEDIDO"
+        Me.PEDIDO.OptionsColumn.AllowEdit = False
+        Me.PEDIDO.OptionsColumn.AllowFocus = False
+        Me.PEDIDO.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[False]
+        Me.PEDIDO.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.PEDIDO.OptionsColumn.ReadOnly = True
+        Me.PEDIDO.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.PEDIDO.Visible = True
+        Me.PEDIDO.VisibleIndex = 1
+        Me.PEDIDO.Width = 167
+        '
+        'DIAS
+        '
+        Me.DIAS.AppearanceCell.Options.UseTextOptions = True
+        Me.DIAS.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.DIAS.AppearanceHeader.Options.UseTextOptions = True
+        Me.DIAS.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.DIAS.Caption = "Dias em Atraso"
+        Me.DIAS.FieldName = "DIAS"
+        Me.DIAS.Name = "DIAS"
+        Me.DIAS.OptionsColumn.AllowEdit = False
+        Me.DIAS.OptionsColumn.AllowFocus = False
+        Me.DIAS.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.DIAS.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.DIAS.OptionsColumn.ReadOnly = True
+        Me.DIAS.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
+        Me.DIAS.Visible = True
+        Me.DIAS.VisibleIndex = 2
+        Me.DIAS.Width = 107
+        '
+        'RepositoryItemCalcEdit1
+        '
+        Me.RepositoryItemCalcEdit1.AutoHeight = False
+        Me.RepositoryItemCalcEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemCalcEdit1.Name = "RepositoryItemCalcEdit1"
+        '
+        'RepositoryItemLookUpEdit2
+        '
+        Me.RepositoryItemLookUpEdit2.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.RepositoryItemLookUpEdit2.Appearance.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit2.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit2.Appearance.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit2.Appearance.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDown.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDown.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDown.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDown.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDownHeader.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDownHeader.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDownHeader.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDownHeader.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit2.AppearanceFocused.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit2.AppearanceFocused.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit2.AppearanceFocused.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit2.AppearanceFocused.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit2.AutoHeight = False
+        Me.RepositoryItemLookUpEdit2.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemLookUpEdit2.CaseSensitiveSearch = True
+        Me.RepositoryItemLookUpEdit2.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.RepositoryItemLookUpEdit2.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Código Conta", "Código", 10, DevExpress.Utils.FormatType.None, "", False, DevExpress.Utils.HorzAlignment.[Default]), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Nome Conta", "Conta", 25, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.[Default], DevExpress.Data.ColumnSortOrder.Ascending)})
+        Me.RepositoryItemLookUpEdit2.Name = "RepositoryItemLookUpEdit2"
+        Me.RepositoryItemLookUpEdit2.NullText = ""
+        Me.RepositoryItemLookUpEdit2.PopupBorderStyle = DevExpress.XtraEditors.Controls.PopupBorderStyles.Flat
+        Me.RepositoryItemLookUpEdit2.ValidateOnEnterKey = True
+        '
+        'GridView4
+        '
+        Me.GridView4.GridControl = Me.GridControl2
+        Me.GridView4.Name = "GridView4"
+        '
+        'OutlookPanelFiltro
+        '
+        Me.OutlookPanelFiltro.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.OutlookPanelFiltro.Collapsed = True
+        Me.OutlookPanelFiltro.Controls.Add(Me.GroupBox1)
+        Me.OutlookPanelFiltro.Controls.Add(Me.txtDataFim)
+        Me.OutlookPanelFiltro.Controls.Add(Me.txtDataInicio)
+        Me.OutlookPanelFiltro.Controls.Add(Me.Label2)
+        Me.OutlookPanelFiltro.Controls.Add(Me.Label1)
+        Me.OutlookPanelFiltro.Controls.Add(Me.btFiltrar)
+        Me.OutlookPanelFiltro.Dock = System.Windows.Forms.DockStyle.Top
+        Me.OutlookPanelFiltro.Location = New System.Drawing.Point(0, 0)
+        Me.OutlookPanelFiltro.Name = "OutlookPanelFiltro"
+        Me.OutlookPanelFiltro.Padding = New System.Windows.Forms.Padding(2, 22, 2, 2)
+        Me.OutlookPanelFiltro.Size = New System.Drawing.Size(270, 154)
+        Me.OutlookPanelFiltro.TabIndex = 0
+        Me.OutlookPanelFiltro.Text = "Filtro"
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.chkNaoDevolvidos)
+        Me.GroupBox1.Controls.Add(Me.Label4)
+        Me.GroupBox1.Controls.Add(Me.txtNomeProduto)
+        Me.GroupBox1.Controls.Add(Me.txtCodigo)
+        Me.GroupBox1.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.GroupBox1.Location = New System.Drawing.Point(14, 77)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(238, 59)
+        Me.GroupBox1.TabIndex = 15
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = " Opcionais"
+        '
+        'chkNaoDevolvidos
+        '
+        Me.chkNaoDevolvidos.Location = New System.Drawing.Point(7, 24)
+        Me.chkNaoDevolvidos.Name = "chkNaoDevolvidos"
+        Me.chkNaoDevolvidos.Properties.Appearance.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkNaoDevolvidos.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.chkNaoDevolvidos.Properties.Appearance.Options.UseFont = True
+        Me.chkNaoDevolvidos.Properties.Appearance.Options.UseForeColor = True
+        Me.chkNaoDevolvidos.Properties.Caption = "Pedidos ainda não devolvidos"
+        Me.chkNaoDevolvidos.Size = New System.Drawing.Size(168, 19)
+        Me.chkNaoDevolvidos.TabIndex = 14
+        '
+        'Label4
+        '
+        Me.Label4.BackColor = System.Drawing.Color.Transparent
+        Me.Label4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label4.Location = New System.Drawing.Point(16, 72)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(88, 16)
+        Me.Label4.TabIndex = 13
+        Me.Label4.Text = "Produto"
+        Me.Label4.Visible = False
+        '
+        'txtNomeProduto
+        '
+        Me.txtNomeProduto.AutoCompletar = Controles.TextoNumerico.SimNao.NAO
+        Me.txtNomeProduto.BackColor = System.Drawing.Color.White
+        Me.txtNomeProduto.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.CinzaClaro_Preto
+        Me.txtNomeProduto.EnterTab = Controles.TextoNumerico.SimNao.NAO
+        Me.txtNomeProduto.Foco = Controles.TextoNumerico.TipoGotFocus.Todo_Texto
+        Me.txtNomeProduto.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtNomeProduto.ForeColor = System.Drawing.Color.Navy
+        Me.txtNomeProduto.Formatacao = Controles.TextoNumerico.TipoFormatacao.N
+        Me.txtNomeProduto.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Padrão
+        Me.txtNomeProduto.Location = New System.Drawing.Point(64, 88)
+        Me.txtNomeProduto.MaxLength = 9
+        Me.txtNomeProduto.MostrarMensagem = True
+        Me.txtNomeProduto.Name = "txtNomeProduto"
+        Me.txtNomeProduto.ReadOnly = True
+        Me.txtNomeProduto.Size = New System.Drawing.Size(80, 20)
+        Me.txtNomeProduto.TabIndex = 12
+        Me.txtNomeProduto.Tag = ""
+        Me.txtNomeProduto.Text = "PRODUTO"
+        Me.txtNomeProduto.Visible = False
+        '
+        'txtCodigo
+        '
+        Me.txtCodigo.AutoCompletar = Controles.TextoNumerico.SimNao.NAO
+        Me.txtCodigo.BackColor = System.Drawing.Color.White
+        Me.txtCodigo.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.CinzaClaro_Preto
+        Me.txtCodigo.EnterTab = Controles.TextoNumerico.SimNao.NAO
+        Me.txtCodigo.Foco = Controles.TextoNumerico.TipoGotFocus.Todo_Texto
+        Me.txtCodigo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCodigo.ForeColor = System.Drawing.Color.Navy
+        Me.txtCodigo.Formatacao = Controles.TextoNumerico.TipoFormatacao.N
+        Me.txtCodigo.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Padrão
+        Me.txtCodigo.Location = New System.Drawing.Point(16, 88)
+        Me.txtCodigo.MaxLength = 9
+        Me.txtCodigo.MostrarMensagem = True
+        Me.txtCodigo.Name = "txtCodigo"
+        Me.txtCodigo.ReadOnly = True
+        Me.txtCodigo.Size = New System.Drawing.Size(40, 20)
+        Me.txtCodigo.TabIndex = 11
+        Me.txtCodigo.Tag = ""
+        Me.txtCodigo.Text = "1"
+        Me.txtCodigo.Visible = False
+        '
+        'txtDataFim
+        '
+        Me.txtDataFim.EditValue = New Date(2005, 10, 24, 0, 0, 0, 0)
+        Me.txtDataFim.EnterMoveNextControl = True
+        Me.txtDataFim.Location = New System.Drawing.Point(109, 50)
+        Me.txtDataFim.Name = "txtDataFim"
+        Me.txtDataFim.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[False]
+        Me.txtDataFim.Properties.Appearance.BorderColor = System.Drawing.SystemColors.Control
+        Me.txtDataFim.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataFim.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataFim.Properties.Appearance.Options.UseBorderColor = True
+        Me.txtDataFim.Properties.Appearance.Options.UseFont = True
+        Me.txtDataFim.Properties.Appearance.Options.UseForeColor = True
+        Me.txtDataFim.Properties.AppearanceDisabled.BackColor = System.Drawing.Color.White
+        Me.txtDataFim.Properties.AppearanceDisabled.BackColor2 = System.Drawing.Color.White
+        Me.txtDataFim.Properties.AppearanceDisabled.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataFim.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataFim.Properties.AppearanceDisabled.Options.UseBackColor = True
+        Me.txtDataFim.Properties.AppearanceDisabled.Options.UseFont = True
+        Me.txtDataFim.Properties.AppearanceDisabled.Options.UseForeColor = True
+        Me.txtDataFim.Properties.AppearanceFocused.BackColor = System.Drawing.SystemColors.Info
+        Me.txtDataFim.Properties.AppearanceFocused.BackColor2 = System.Drawing.SystemColors.Info
+        Me.txtDataFim.Properties.AppearanceFocused.BorderColor = System.Drawing.SystemColors.Highlight
+        Me.txtDataFim.Properties.AppearanceFocused.Options.UseBackColor = True
+        Me.txtDataFim.Properties.AppearanceFocused.Options.UseBorderColor = True
+        Me.txtDataFim.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.txtDataFim.Properties.Mask.BeepOnError = True
+        Me.txtDataFim.Properties.ValidateOnEnterKey = True
+        Me.txtDataFim.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.txtDataFim.Size = New System.Drawing.Size(80, 20)
+        Me.txtDataFim.TabIndex = 9
+        Me.txtDataFim.ToolTip = "Entrega: Fim do período"
+        '
+        'txtDataInicio
+        '
+        Me.txtDataInicio.EditValue = New Date(2005, 10, 24, 0, 0, 0, 0)
+        Me.txtDataInicio.EnterMoveNextControl = True
+        Me.txtDataInicio.Location = New System.Drawing.Point(14, 50)
+        Me.txtDataInicio.Name = "txtDataInicio"
+        Me.txtDataInicio.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[False]
+        Me.txtDataInicio.Properties.Appearance.BorderColor = System.Drawing.SystemColors.Control
+        Me.txtDataInicio.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataInicio.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataInicio.Properties.Appearance.Options.UseBorderColor = True
+        Me.txtDataInicio.Properties.Appearance.Options.UseFont = True
+        Me.txtDataInicio.Properties.Appearance.Options.UseForeColor = True
+        Me.txtDataInicio.Properties.AppearanceDisabled.BackColor = System.Drawing.Color.White
+        Me.txtDataInicio.Properties.AppearanceDisabled.BackColor2 = System.Drawing.Color.White
+        Me.txtDataInicio.Properties.AppearanceDisabled.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataInicio.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataInicio.Properties.AppearanceDisabled.Options.UseBackColor = True
+        Me.txtDataInicio.Properties.AppearanceDisabled.Options.UseFont = True
+        Me.txtDataInicio.Properties.AppearanceDisabled.Options.UseForeColor = True
+        Me.txtDataInicio.Properties.AppearanceFocused.BackColor = System.Drawing.SystemColors.Info
+        Me.txtDataInicio.Properties.AppearanceFocused.BackColor2 = System.Drawing.SystemColors.Info
+        Me.txtDataInicio.Properties.AppearanceFocused.BorderColor = System.Drawing.SystemColors.Highlight
+        Me.txtDataInicio.Properties.AppearanceFocused.Options.UseBackColor = True
+        Me.txtDataInicio.Properties.AppearanceFocused.Options.UseBorderColor = True
+        Me.txtDataInicio.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.txtDataInicio.Properties.Mask.BeepOnError = True
+        Me.txtDataInicio.Properties.ValidateOnEnterKey = True
+        Me.txtDataInicio.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.txtDataInicio.Size = New System.Drawing.Size(80, 20)
+        Me.txtDataInicio.TabIndex = 8
+        Me.txtDataInicio.ToolTip = "Entrega: Início do período"
+        '
+        'Label2
+        '
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.Location = New System.Drawing.Point(109, 34)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(40, 16)
+        Me.Label2.TabIndex = 11
+        Me.Label2.Text = "Fim"
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Location = New System.Drawing.Point(14, 34)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(48, 16)
+        Me.Label1.TabIndex = 10
+        Me.Label1.Text = "Inicio"
+        '
+        'btFiltrar
+        '
+        Me.btFiltrar.BackColor = System.Drawing.Color.Transparent
+        Me.btFiltrar.Image = Nothing
+        Me.btFiltrar.Location = New System.Drawing.Point(204, 48)
+        Me.btFiltrar.Name = "btFiltrar"
+        Me.btFiltrar.Size = New System.Drawing.Size(48, 22)
+        Me.btFiltrar.TabIndex = 2
+        Me.btFiltrar.Text = "Filtrar"
+        Me.btFiltrar.UseVisualStyleBackColor = False
+        '
+        'StiOutlookBarInfosProdutos
+        '
+        Me.StiOutlookBarInfosProdutos.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.StiOutlookBarInfosProdutos.AutoScroll = True
+        Me.StiOutlookBarInfosProdutos.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.StiOutlookBarInfosProdutos.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.StiOutlookBarInfosProdutos.Controls.Add(Me.OutlookPanelFiltro)
+        Me.StiOutlookBarInfosProdutos.Location = New System.Drawing.Point(736, 43)
+        Me.StiOutlookBarInfosProdutos.Name = "StiOutlookBarInfosProdutos"
+        Me.StiOutlookBarInfosProdutos.Size = New System.Drawing.Size(272, 606)
+        Me.StiOutlookBarInfosProdutos.TabIndex = 462
+        '
+        'bmrMenu
+        '
+        Me.bmrMenu.AllowShowToolbarsPopup = False
+        Me.bmrMenu.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.barMenu})
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl1)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl2)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl3)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl4)
+        Me.bmrMenu.DockWindowTabFont = New System.Drawing.Font("Arial", 8.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bmrMenu.Form = Me
+        Me.bmrMenu.Images = Me.imlMenu
+        Me.bmrMenu.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.cboMenuOperacoes, Me.btnFim, Me.btnMenuImprime, Me.btnMenuExporta, Me.btnMenuExportaExcel, Me.btnMenuExportaHTML, Me.btnMenuExportaTXT})
+        Me.bmrMenu.LargeImages = Me.imlMenu
+        Me.bmrMenu.MaxItemId = 27
+        Me.bmrMenu.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageEdit1, Me.RepositoryItemTextEdit1})
+        Me.bmrMenu.ShowCloseButton = True
+        '
+        'barMenu
+        '
+        Me.barMenu.BarAppearance.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.barMenu.BarAppearance.Normal.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.barMenu.BarAppearance.Normal.Options.UseForeColor = True
+        Me.barMenu.BarItemHorzIndent = 8
+        Me.barMenu.BarItemVertIndent = 1
+        Me.barMenu.BarName = "Tools"
+        Me.barMenu.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Top
+        Me.barMenu.DockCol = 0
+        Me.barMenu.DockRow = 0
+        Me.barMenu.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.barMenu.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.Caption, Me.cboMenuOperacoes, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.btnFim)})
+        Me.barMenu.OptionsBar.AllowQuickCustomization = False
+        Me.barMenu.OptionsBar.DrawDragBorder = False
+        Me.barMenu.OptionsBar.MultiLine = True
+        Me.barMenu.OptionsBar.UseWholeRow = True
+        Me.barMenu.Text = "Tools"
+        '
+        'cboMenuOperacoes
+        '
+        Me.cboMenuOperacoes.Caption = "&Operações"
+        Me.cboMenuOperacoes.Id = 0
+        Me.cboMenuOperacoes.ImageIndex = 1
+        Me.cboMenuOperacoes.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuImprime), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExporta)})
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.AppearanceMenu.Normal.Options.UseForeColor = True
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.BackColor = System.Drawing.Color.FromArgb(CType(CType(153, Byte), Integer), CType(CType(187, Byte), Integer), CType(CType(234, Byte), Integer))
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.ForeColor = System.Drawing.Color.Navy
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.Options.UseBackColor = True
+        Me.cboMenuOperacoes.MenuAppearance.SideStrip.Options.UseForeColor = True
+        Me.cboMenuOperacoes.Name = "cboMenuOperacoes"
+        Me.cboMenuOperacoes.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'btnMenuImprime
+        '
+        Me.btnMenuImprime.Caption = "Imprime"
+        Me.btnMenuImprime.Id = 19
+        Me.btnMenuImprime.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F2)
+        Me.btnMenuImprime.Name = "btnMenuImprime"
+        Me.btnMenuImprime.ShortcutKeyDisplayString = "F2"
+        '
+        'btnMenuExporta
+        '
+        Me.btnMenuExporta.Caption = "Exporta"
+        Me.btnMenuExporta.Id = 23
+        Me.btnMenuExporta.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportaExcel), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportaHTML), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportaTXT)})
+        Me.btnMenuExporta.Name = "btnMenuExporta"
+        '
+        'btnMenuExportaExcel
+        '
+        Me.btnMenuExportaExcel.Caption = "Excel"
+        Me.btnMenuExportaExcel.Id = 24
+        Me.btnMenuExportaExcel.Name = "btnMenuExportaExcel"
+        '
+        'btnMenuExportaHTML
+        '
+        Me.btnMenuExportaHTML.Caption = "Html"
+        Me.btnMenuExportaHTML.Id = 25
+        Me.btnMenuExportaHTML.Name = "btnMenuExportaHTML"
+        '
+        'btnMenuExportaTXT
+        '
+        Me.btnMenuExportaTXT.Caption = "Txt"
+        Me.btnMenuExportaTXT.Id = 26
+        Me.btnMenuExportaTXT.Name = "btnMenuExportaTXT"
+        '
+        'btnFim
+        '
+        Me.btnFim.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.btnFim.Caption = "&Fim"
+        Me.btnFim.Id = 18
+        Me.btnFim.ImageIndex = 0
+        Me.btnFim.Name = "btnFim"
+        Me.btnFim.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'BarDockControl1
+        '
+        Me.BarDockControl1.CausesValidation = False
+        Me.BarDockControl1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.BarDockControl1.Location = New System.Drawing.Point(0, 0)
+        Me.BarDockControl1.Size = New System.Drawing.Size(1032, 37)
+        '
+        'BarDockControl2
+        '
+        Me.BarDockControl2.CausesValidation = False
+        Me.BarDockControl2.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.BarDockControl2.Location = New System.Drawing.Point(0, 670)
+        Me.BarDockControl2.Size = New System.Drawing.Size(1032, 0)
+        '
+        'BarDockControl3
+        '
+        Me.BarDockControl3.CausesValidation = False
+        Me.BarDockControl3.Dock = System.Windows.Forms.DockStyle.Left
+        Me.BarDockControl3.Location = New System.Drawing.Point(0, 37)
+        Me.BarDockControl3.Size = New System.Drawing.Size(0, 633)
+        '
+        'BarDockControl4
+        '
+        Me.BarDockControl4.CausesValidation = False
+        Me.BarDockControl4.Dock = System.Windows.Forms.DockStyle.Right
+        Me.BarDockControl4.Location = New System.Drawing.Point(1032, 37)
+        Me.BarDockControl4.Size = New System.Drawing.Size(0, 633)
+        '
+        'imlMenu
+        '
+        Me.imlMenu.ImageStream = CType(resources.GetObject("imlMenu.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imlMenu.TransparentColor = System.Drawing.Color.Transparent
+        Me.imlMenu.Images.SetKeyName(0, "79.bmp")
+        Me.imlMenu.Images.SetKeyName(1, "PbMenuOperacoes.Image.png")
+        '
+        'RepositoryItemImageEdit1
+        '
+        Me.RepositoryItemImageEdit1.AutoHeight = False
+        Me.RepositoryItemImageEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageEdit1.Name = "RepositoryItemImageEdit1"
+        '
+        'RepositoryItemTextEdit1
+        '
+        Me.RepositoryItemTextEdit1.AutoHeight = False
+        Me.RepositoryItemTextEdit1.Name = "RepositoryItemTextEdit1"
+        '
+        'dlfMenu
+        '
+        Me.dlfMenu.LookAndFeel.SkinName = "FcamaraMisterChefSkindefault"
+        '
+        'lblAguarde
+        '
+        Me.lblAguarde.Appearance.BackColor = System.Drawing.Color.LimeGreen
+        Me.lblAguarde.Appearance.BackColor2 = System.Drawing.Color.Green
+        Me.lblAguarde.Appearance.Font = New System.Drawing.Font("Arial", 16.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.lblAguarde.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        Me.lblAguarde.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblAguarde.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.lblAguarde.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.lblAguarde.Location = New System.Drawing.Point(288, 310)
+        Me.lblAguarde.Name = "lblAguarde"
+        Me.lblAguarde.Size = New System.Drawing.Size(384, 55)
+        Me.lblAguarde.TabIndex = 496
+        Me.lblAguarde.Text = "Aguarde, consultando servidor"
+        Me.lblAguarde.Visible = False
+        '
+        'lblRodape
+        '
+        Me.lblRodape.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.lblRodape.Appearance.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.lblRodape.Appearance.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.lblRodape.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.lblRodape.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblRodape.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.lblRodape.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.lblRodape.Location = New System.Drawing.Point(0, 653)
+        Me.lblRodape.Name = "lblRodape"
+        Me.lblRodape.Size = New System.Drawing.Size(1032, 17)
+        Me.lblRodape.TabIndex = 523
+        Me.lblRodape.Text = "F2 - Imprime"
+        '
+        'FRM_Relatorio_ComodatoConsignacao_EmAtraso
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(198, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(1032, 670)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.lblRodape)
+        Me.Controls.Add(Me.lblAguarde)
+        Me.Controls.Add(Me.StiOutlookBarInfosProdutos)
+        Me.Controls.Add(Me.PanelControl1)
+        Me.Controls.Add(Me.BarDockControl3)
+        Me.Controls.Add(Me.BarDockControl4)
+        Me.Controls.Add(Me.BarDockControl2)
+        Me.Controls.Add(Me.BarDockControl1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FRM_Relatorio_ComodatoConsignacao_EmAtraso"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = ".: Listagem de Clientes com Devolução Atrasada :."
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl1.ResumeLayout(False)
+        Me.PanelControl1.PerformLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCalcEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemLookUpEdit2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView4, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.OutlookPanelFiltro.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        CType(Me.chkNaoDevolvidos.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataFim.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataFim.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataInicio.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataInicio.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.StiOutlookBarInfosProdutos.ResumeLayout(False)
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemTextEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager
+    Friend WithEvents barMenu As DevExpress.XtraBars.Bar
+    Friend WithEvents cboMenuOperacoes As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuImprime As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFim As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl2 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl4 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents imlMenu As System.Windows.Forms.ImageList
+    Friend WithEvents RepositoryItemImageEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemImageEdit
+    Friend WithEvents RepositoryItemTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents dlfMenu As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents btnMenuExporta As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuExportaExcel As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaHTML As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaTXT As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents lblAguarde As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblRodape As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDataFim As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtDataInicio As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkNaoDevolvidos As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtNomeProduto As Controles.TextoNumerico
+    Friend WithEvents txtCodigo As Controles.TextoNumerico
+End Class

@@ -1,0 +1,66 @@
+Imports DevExpress.Utils
+Imports System.Data.SqlClient
+Imports ClassesDraveDex.Configuracoes
+Imports ClassesDraveDex
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraASPNET
+Imports DevExpress.XtraPrinting
+Imports System.Drawing.SystemIcons
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraReports.UI
+Imports DevExpress.Utils.Menu
+Imports DevExpress.XtraBars
+
+Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Private Sub btnMenuExportaExcel_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaExcel.ItemClick
+
+        ' Any exception from the export or the message box is caught and discarded, so the user
+        ' gets no feedback on failure.
+        Try
+            ' DataRowCount counts the view's data rows, so an empty or fully filtered list shows
+            ' the message instead of writing a file.
+            If GridView1.DataRowCount > 0 Then
+                FuncoesDados.ExportaRelatoriosExcel(GridControl2, "C:\Ms\DraveDex\Relatorios\", "RLTCuponsECFeNFD" & ArmazenaDataExporta & ArmazenaLojaExporta & ".xls", "Arquivos Excel (*.xls)|*.xls")
+            Else
+                FuncoesDados.MontaMsgBox("Lista sem dados !", 2, Config.paf_nome)
+            End If
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Private Sub btnMenuExportaHtml_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaHtml.ItemClick
+
+        Try
+            If GridView1.DataRowCount > 0 Then
+                FuncoesDados.ExportaRelatoriosHTML(GridView1, "C:\Ms\DraveDex\Relatorios\", "RLTCuponsECFeNFD" & ArmazenaDataExporta & ArmazenaLojaExporta & ".html", "Arquivos Texto (*.html)|*.html")
+            Else
+                FuncoesDados.MontaMsgBox("Lista sem dados !", 2, Config.paf_nome)
+            End If
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Private Sub btnMenuExportaTXT_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaTXT.ItemClick
+
+        Try
+            If GridView1.DataRowCount > 0 Then
+                ' This uses the same folder and name pattern as the Excel and HTML exports. Only
+                ' the extension and the dialog filter differ.
+                FuncoesDados.ExportaRelatoriosTXT(GridView1, "C:\Ms\DraveDex\Relatorios\", "RLTCuponsECFeNFD" & ArmazenaDataExporta & ArmazenaLojaExporta & ".txt", "Arquivos Texto (*.txt)|*.txt", "", True)
+            Else
+                FuncoesDados.MontaMsgBox("Lista sem dados !", 2, Config.paf_nome)
+            End If
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+End Class

@@ -1,0 +1,1155 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FRM_Relatorio_Pedidos_Online
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Relatorio_Pedidos_Online))
+        Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.GridControl1 = New DevExpress.XtraGrid.GridControl()
+        Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.colDataCaixa = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colCOO = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colNumeroCupom = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colCliente = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colIntegracao = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colCodigoExterno = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colPagoOnline = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colTotalVenda = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colComissao = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colLoja = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemCalcEdit2 = New DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit()
+        Me.RepositoryItemLookUpEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit()
+        Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.StiOutlookBarInfosProdutos = New Stimulsoft.Controls.StiOutlookBar()
+        Me.OutlookPanelPeriodo = New Stimulsoft.Controls.StiOutlookPanel()
+        Me.txtDataFim = New DevExpress.XtraEditors.DateEdit()
+        Me.txtDataInicio = New DevExpress.XtraEditors.DateEdit()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.btFiltrar = New Stimulsoft.Controls.StiButton()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lblAguarde = New DevExpress.XtraEditors.LabelControl()
+        Me.lblRodape = New DevExpress.XtraEditors.LabelControl()
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.barMenu = New DevExpress.XtraBars.Bar()
+        Me.btnMenuOperacoes = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuImprime = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportar = New DevExpress.XtraBars.BarSubItem()
+        Me.btnMenuExportaExcel = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportaHtml = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMenuExportaTXT = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnFim = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarDockControl1 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl2 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl3 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl4 = New DevExpress.XtraBars.BarDockControl()
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.OutlookPanelLojas = New Stimulsoft.Controls.StiOutlookPanel()
+        Me.btMarcarTodos = New Stimulsoft.Controls.StiButton()
+        Me.GridControlLojas = New DevExpress.XtraGrid.GridControl()
+        Me.GridView5 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn3 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn4 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn5 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn6 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemImageComboBox3 = New DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox()
+        Me.GridView6 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl1.SuspendLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCalcEdit2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.StiOutlookBarInfosProdutos.SuspendLayout()
+        Me.OutlookPanelPeriodo.SuspendLayout()
+        CType(Me.txtDataFim.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataFim.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataInicio.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDataInicio.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.OutlookPanelLojas.SuspendLayout()
+        CType(Me.GridControlLojas, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageComboBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PanelControl1
+        '
+        Me.PanelControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PanelControl1.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.PanelControl1.Appearance.Options.UseBackColor = True
+        Me.PanelControl1.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.PanelControl1.Controls.Add(Me.PictureBox1)
+        Me.PanelControl1.Controls.Add(Me.GridControl1)
+        Me.PanelControl1.Location = New System.Drawing.Point(7, 39)
+        Me.PanelControl1.Name = "PanelControl1"
+        Me.PanelControl1.Size = New System.Drawing.Size(721, 641)
+        Me.PanelControl1.TabIndex = 0
+        Me.PanelControl1.TabStop = True
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(56, 240)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(285, 33)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox1.TabIndex = 445
+        Me.PictureBox1.TabStop = False
+        Me.PictureBox1.Visible = False
+        '
+        'GridControl1
+        '
+        Me.GridControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControl1.Location = New System.Drawing.Point(12, 11)
+        Me.GridControl1.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControl1.MainView = Me.GridView2
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCalcEdit2, Me.RepositoryItemLookUpEdit1})
+        Me.GridControl1.Size = New System.Drawing.Size(697, 619)
+        Me.GridControl1.TabIndex = 50
+        Me.GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView2, Me.GridView3})
+        '
+        'GridView2
+        '
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(247, 251, 255)
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(154, 190, 243)
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(247, 251, 255)
+        Me.GridView2.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView2.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(231, 242, 254)
+        Me.GridView2.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView2.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView2.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(62, 109, 185)
+        Me.GridView2.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(59, 97, 156)
+        Me.GridView2.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView2.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseFont = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView2.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(49, 106, 197)
+        Me.GridView2.Appearance.FocusedRow.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView2.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseFont = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FooterPanel.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseFont = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupFooter.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseFont = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(62, 109, 185)
+        Me.GridView2.Appearance.GroupPanel.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView2.Appearance.GroupPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseFont = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView2.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(106, 153, 228)
+        Me.GridView2.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(208, 224, 251)
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(99, 127, 196)
+        Me.GridView2.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView2.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.Options.UseFont = True
+        Me.GridView2.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(249, 252, 255)
+        Me.GridView2.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(88, 129, 185)
+        Me.GridView2.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView2.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView2.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Row.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView2.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.Row.Options.UseBackColor = True
+        Me.GridView2.Appearance.Row.Options.UseFont = True
+        Me.GridView2.Appearance.Row.Options.UseForeColor = True
+        Me.GridView2.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(69, 126, 217)
+        Me.GridView2.Appearance.SelectedRow.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseFont = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(99, 127, 196)
+        Me.GridView2.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.EvenRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.EvenRow.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.EvenRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.AppearancePrint.FilterPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.FilterPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.FooterPanel.BackColor = System.Drawing.Color.LightGray
+        Me.GridView2.AppearancePrint.FooterPanel.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.FooterPanel.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.FooterPanel.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.FooterPanel.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView2.AppearancePrint.GroupFooter.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.AppearancePrint.GroupFooter.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseFont = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.GroupFooter.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView2.AppearancePrint.GroupFooter.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridView2.AppearancePrint.GroupRow.BackColor = System.Drawing.Color.LightGray
+        Me.GridView2.AppearancePrint.GroupRow.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupRow.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupRow.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.GroupRow.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridView2.AppearancePrint.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(224, 224, 224)
+        Me.GridView2.AppearancePrint.HeaderPanel.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.HeaderPanel.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Lines.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.Lines.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Lines.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.Lines.Options.UseFont = True
+        Me.GridView2.AppearancePrint.OddRow.BackColor = System.Drawing.Color.LightGray
+        Me.GridView2.AppearancePrint.OddRow.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.OddRow.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.OddRow.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView2.AppearancePrint.OddRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.OddRow.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.OddRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.OddRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.OddRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.AppearancePrint.Preview.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Preview.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Row.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.GridView2.AppearancePrint.Row.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Row.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.Row.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView2.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colDataCaixa, Me.colCOO, Me.colNumeroCupom, Me.colCliente, Me.colIntegracao, Me.colCodigoExterno, Me.colPagoOnline, Me.colTotalVenda, Me.colComissao, Me.colLoja})
+        Me.GridView2.CustomizationFormBounds = New System.Drawing.Rectangle(806, 491, 208, 154)
+        Me.GridView2.GridControl = Me.GridControl1
+        Me.GridView2.GroupPanelText = "Arraste a coluna para agrupar."
+        Me.GridView2.GroupRowHeight = 0
+        Me.GridView2.Name = "GridView2"
+        Me.GridView2.OptionsBehavior.Editable = False
+        Me.GridView2.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView2.OptionsNavigation.UseTabKey = False
+        Me.GridView2.OptionsPrint.AutoWidth = False
+        Me.GridView2.OptionsPrint.EnableAppearanceEvenRow = True
+        Me.GridView2.OptionsPrint.EnableAppearanceOddRow = True
+        Me.GridView2.OptionsPrint.PrintDetails = True
+        Me.GridView2.OptionsPrint.PrintFilterInfo = True
+        Me.GridView2.OptionsPrint.PrintHorzLines = False
+        Me.GridView2.OptionsPrint.PrintPreview = True
+        Me.GridView2.OptionsPrint.PrintVertLines = False
+        Me.GridView2.OptionsSelection.EnableAppearanceFocusedCell = False
+        Me.GridView2.OptionsView.ColumnAutoWidth = False
+        Me.GridView2.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView2.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView2.OptionsView.ShowAutoFilterRow = True
+        Me.GridView2.OptionsView.ShowFooter = True
+        Me.GridView2.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView2.OptionsView.ShowIndicator = False
+        Me.GridView2.PaintStyleName = "MixedXP"
+        Me.GridView2.ShowButtonMode = DevExpress.XtraGrid.Views.Base.ShowButtonModeEnum.ShowForFocusedRow
+        '
+        'colDataCaixa
+        '
+        Me.colDataCaixa.Caption = "Data Caixa"
+        Me.colDataCaixa.FieldName = "Data Caixa"
+        Me.colDataCaixa.Name = "colDataCaixa"
+        Me.colDataCaixa.OptionsColumn.FixedWidth = True
+        Me.colDataCaixa.Visible = True
+        Me.colDataCaixa.VisibleIndex = 0
+        Me.colDataCaixa.Width = 82
+        '
+        'colCOO
+        '
+        Me.colCOO.Caption = "COO"
+        Me.colCOO.FieldName = "COO"
+        Me.colCOO.Name = "colCOO"
+        Me.colCOO.OptionsColumn.FixedWidth = True
+        Me.colCOO.Visible = True
+        Me.colCOO.VisibleIndex = 1
+        Me.colCOO.Width = 71
+        '
+        'colNumeroCupom
+        '
+        Me.colNumeroCupom.Caption = "N° Pedido"
+        Me.colNumeroCupom.FieldName = "Nº Cupom"
+        Me.colNumeroCupom.Name = "colNumeroCupom"
+        Me.colNumeroCupom.OptionsColumn.FixedWidth = True
+        Me.colNumeroCupom.Visible = True
+        Me.colNumeroCupom.VisibleIndex = 2
+        Me.colNumeroCupom.Width = 115
+        '
+        'colCliente
+        '
+        Me.colCliente.Caption = "Cliente"
+        Me.colCliente.FieldName = "Nome Cliente"
+        Me.colCliente.Name = "colCliente"
+        Me.colCliente.OptionsColumn.FixedWidth = True
+        Me.colCliente.Visible = True
+        Me.colCliente.VisibleIndex = 3
+        Me.colCliente.Width = 264
+        '
+        'colIntegracao
+        '
+        Me.colIntegracao.Caption = "Integração"
+        Me.colIntegracao.FieldName = "NomeIntegracao"
+        Me.colIntegracao.Name = "colIntegracao"
+        Me.colIntegracao.OptionsColumn.FixedWidth = True
+        Me.colIntegracao.Visible = True
+        Me.colIntegracao.VisibleIndex = 4
+        Me.colIntegracao.Width = 247
+        '
+        'colCodigoExterno
+        '
+        Me.colCodigoExterno.Caption = "Código Externo"
+        Me.colCodigoExterno.FieldName = "CodigoExterno"
+        Me.colCodigoExterno.Name = "colCodigoExterno"
+        Me.colCodigoExterno.OptionsColumn.FixedWidth = True
+        Me.colCodigoExterno.Visible = True
+        Me.colCodigoExterno.VisibleIndex = 5
+        Me.colCodigoExterno.Width = 112
+        '
+        'colPagoOnline
+        '
+        Me.colPagoOnline.Caption = "Pago Online"
+        Me.colPagoOnline.FieldName = "PagoOnline"
+        Me.colPagoOnline.Name = "colPagoOnline"
+        Me.colPagoOnline.OptionsColumn.FixedWidth = True
+        Me.colPagoOnline.Visible = True
+        Me.colPagoOnline.VisibleIndex = 6
+        Me.colPagoOnline.Width = 68
+        '
+        'colTotalVenda
+        '
+        Me.colTotalVenda.Caption = "Total Venda"
+        Me.colTotalVenda.DisplayFormat.FormatString = "{0:N2}"
+        Me.colTotalVenda.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.colTotalVenda.FieldName = "ValorTotal"
+        Me.colTotalVenda.Name = "colTotalVenda"
+        Me.colTotalVenda.OptionsColumn.FixedWidth = True
+        Me.colTotalVenda.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "ValorTotal", "{0:N2}")})
+        Me.colTotalVenda.Visible = True
+        Me.colTotalVenda.VisibleIndex = 7
+        Me.colTotalVenda.Width = 110
+        '
+        'colComissao
+        '
+        Me.colComissao.Caption = "Comissão"
+        Me.colComissao.DisplayFormat.FormatString = "{0:N2}"
+        Me.colComissao.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.colComissao.FieldName = "ComissaoPedidosOnline"
+        Me.colComissao.Name = "colComissao"
+        Me.colComissao.OptionsColumn.FixedWidth = True
+        Me.colComissao.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "ComissaoPedidosOnline", "{0:N2}")})
+        Me.colComissao.Visible = True
+        Me.colComissao.VisibleIndex = 8
+        Me.colComissao.Width = 110
+        '
+        'colLoja
+        '
+        Me.colLoja.Caption = "Loja"
+        Me.colLoja.FieldName = "Loja"
+        Me.colLoja.Name = "colLoja"
+        Me.colLoja.OptionsColumn.FixedWidth = True
+        Me.colLoja.Visible = True
+        Me.colLoja.VisibleIndex = 9
+        Me.colLoja.Width = 40
+        '
+        'RepositoryItemCalcEdit2
+        '
+        Me.RepositoryItemCalcEdit2.AutoHeight = False
+        Me.RepositoryItemCalcEdit2.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemCalcEdit2.Name = "RepositoryItemCalcEdit2"
+        '
+        'RepositoryItemLookUpEdit1
+        '
+        Me.RepositoryItemLookUpEdit1.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.RepositoryItemLookUpEdit1.Appearance.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.Appearance.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.Appearance.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AutoHeight = False
+        Me.RepositoryItemLookUpEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemLookUpEdit1.CaseSensitiveSearch = True
+        Me.RepositoryItemLookUpEdit1.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.RepositoryItemLookUpEdit1.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Código Conta", "Código", 10, DevExpress.Utils.FormatType.None, "", False, DevExpress.Utils.HorzAlignment.[Default]), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Nome Conta", "Conta", 25, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.[Default], DevExpress.Data.ColumnSortOrder.Ascending)})
+        Me.RepositoryItemLookUpEdit1.Name = "RepositoryItemLookUpEdit1"
+        Me.RepositoryItemLookUpEdit1.NullText = ""
+        Me.RepositoryItemLookUpEdit1.PopupBorderStyle = DevExpress.XtraEditors.Controls.PopupBorderStyles.Flat
+        Me.RepositoryItemLookUpEdit1.ValidateOnEnterKey = True
+        '
+        'GridView3
+        '
+        Me.GridView3.GridControl = Me.GridControl1
+        Me.GridView3.Name = "GridView3"
+        '
+        'StiOutlookBarInfosProdutos
+        '
+        Me.StiOutlookBarInfosProdutos.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.StiOutlookBarInfosProdutos.AutoScroll = True
+        Me.StiOutlookBarInfosProdutos.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.StiOutlookBarInfosProdutos.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.StiOutlookBarInfosProdutos.Controls.Add(Me.OutlookPanelLojas)
+        Me.StiOutlookBarInfosProdutos.Controls.Add(Me.OutlookPanelPeriodo)
+        Me.StiOutlookBarInfosProdutos.Location = New System.Drawing.Point(737, 39)
+        Me.StiOutlookBarInfosProdutos.Name = "StiOutlookBarInfosProdutos"
+        Me.StiOutlookBarInfosProdutos.Size = New System.Drawing.Size(272, 641)
+        Me.StiOutlookBarInfosProdutos.TabIndex = 441
+        '
+        'OutlookPanelPeriodo
+        '
+        Me.OutlookPanelPeriodo.Collapsed = True
+        Me.OutlookPanelPeriodo.Controls.Add(Me.txtDataFim)
+        Me.OutlookPanelPeriodo.Controls.Add(Me.txtDataInicio)
+        Me.OutlookPanelPeriodo.Controls.Add(Me.Label2)
+        Me.OutlookPanelPeriodo.Controls.Add(Me.btFiltrar)
+        Me.OutlookPanelPeriodo.Controls.Add(Me.Label1)
+        Me.OutlookPanelPeriodo.Dock = System.Windows.Forms.DockStyle.Top
+        Me.OutlookPanelPeriodo.Location = New System.Drawing.Point(0, 0)
+        Me.OutlookPanelPeriodo.Name = "OutlookPanelPeriodo"
+        Me.OutlookPanelPeriodo.Padding = New System.Windows.Forms.Padding(2, 22, 2, 2)
+        Me.OutlookPanelPeriodo.Size = New System.Drawing.Size(270, 73)
+        Me.OutlookPanelPeriodo.TabIndex = 0
+        Me.OutlookPanelPeriodo.Text = "Período"
+        '
+        'txtDataFim
+        '
+        Me.txtDataFim.EditValue = New Date(2005, 10, 24, 0, 0, 0, 0)
+        Me.txtDataFim.EnterMoveNextControl = True
+        Me.txtDataFim.Location = New System.Drawing.Point(108, 43)
+        Me.txtDataFim.Name = "txtDataFim"
+        Me.txtDataFim.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[False]
+        Me.txtDataFim.Properties.Appearance.BorderColor = System.Drawing.SystemColors.Control
+        Me.txtDataFim.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataFim.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataFim.Properties.Appearance.Options.UseBorderColor = True
+        Me.txtDataFim.Properties.Appearance.Options.UseFont = True
+        Me.txtDataFim.Properties.Appearance.Options.UseForeColor = True
+        Me.txtDataFim.Properties.AppearanceDisabled.BackColor = System.Drawing.Color.White
+        Me.txtDataFim.Properties.AppearanceDisabled.BackColor2 = System.Drawing.Color.White
+        Me.txtDataFim.Properties.AppearanceDisabled.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataFim.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataFim.Properties.AppearanceDisabled.Options.UseBackColor = True
+        Me.txtDataFim.Properties.AppearanceDisabled.Options.UseFont = True
+        Me.txtDataFim.Properties.AppearanceDisabled.Options.UseForeColor = True
+        Me.txtDataFim.Properties.AppearanceFocused.BackColor = System.Drawing.SystemColors.Info
+        Me.txtDataFim.Properties.AppearanceFocused.BackColor2 = System.Drawing.SystemColors.Info
+        Me.txtDataFim.Properties.AppearanceFocused.BorderColor = System.Drawing.SystemColors.Highlight
+        Me.txtDataFim.Properties.AppearanceFocused.Options.UseBackColor = True
+        Me.txtDataFim.Properties.AppearanceFocused.Options.UseBorderColor = True
+        Me.txtDataFim.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.txtDataFim.Properties.Mask.BeepOnError = True
+        Me.txtDataFim.Properties.ValidateOnEnterKey = True
+        Me.txtDataFim.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.txtDataFim.Size = New System.Drawing.Size(88, 20)
+        Me.txtDataFim.TabIndex = 1
+        '
+        'txtDataInicio
+        '
+        Me.txtDataInicio.EditValue = New Date(2005, 10, 24, 0, 0, 0, 0)
+        Me.txtDataInicio.EnterMoveNextControl = True
+        Me.txtDataInicio.Location = New System.Drawing.Point(8, 43)
+        Me.txtDataInicio.Name = "txtDataInicio"
+        Me.txtDataInicio.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[False]
+        Me.txtDataInicio.Properties.Appearance.BorderColor = System.Drawing.SystemColors.Control
+        Me.txtDataInicio.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataInicio.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataInicio.Properties.Appearance.Options.UseBorderColor = True
+        Me.txtDataInicio.Properties.Appearance.Options.UseFont = True
+        Me.txtDataInicio.Properties.Appearance.Options.UseForeColor = True
+        Me.txtDataInicio.Properties.AppearanceDisabled.BackColor = System.Drawing.Color.White
+        Me.txtDataInicio.Properties.AppearanceDisabled.BackColor2 = System.Drawing.Color.White
+        Me.txtDataInicio.Properties.AppearanceDisabled.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataInicio.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataInicio.Properties.AppearanceDisabled.Options.UseBackColor = True
+        Me.txtDataInicio.Properties.AppearanceDisabled.Options.UseFont = True
+        Me.txtDataInicio.Properties.AppearanceDisabled.Options.UseForeColor = True
+        Me.txtDataInicio.Properties.AppearanceFocused.BackColor = System.Drawing.SystemColors.Info
+        Me.txtDataInicio.Properties.AppearanceFocused.BackColor2 = System.Drawing.SystemColors.Info
+        Me.txtDataInicio.Properties.AppearanceFocused.BorderColor = System.Drawing.SystemColors.Highlight
+        Me.txtDataInicio.Properties.AppearanceFocused.Options.UseBackColor = True
+        Me.txtDataInicio.Properties.AppearanceFocused.Options.UseBorderColor = True
+        Me.txtDataInicio.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.txtDataInicio.Properties.Mask.BeepOnError = True
+        Me.txtDataInicio.Properties.ValidateOnEnterKey = True
+        Me.txtDataInicio.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.txtDataInicio.Size = New System.Drawing.Size(88, 20)
+        Me.txtDataInicio.TabIndex = 0
+        '
+        'Label2
+        '
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.Location = New System.Drawing.Point(107, 27)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(39, 16)
+        Me.Label2.TabIndex = 7
+        Me.Label2.Text = "Fim"
+        '
+        'btFiltrar
+        '
+        Me.btFiltrar.BackColor = System.Drawing.Color.Transparent
+        Me.btFiltrar.Image = Nothing
+        Me.btFiltrar.Location = New System.Drawing.Point(206, 41)
+        Me.btFiltrar.Name = "btFiltrar"
+        Me.btFiltrar.Size = New System.Drawing.Size(48, 22)
+        Me.btFiltrar.TabIndex = 2
+        Me.btFiltrar.Text = "Filtrar"
+        Me.btFiltrar.UseVisualStyleBackColor = False
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Location = New System.Drawing.Point(8, 27)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(40, 16)
+        Me.Label1.TabIndex = 6
+        Me.Label1.Text = "Início"
+        '
+        'lblAguarde
+        '
+        Me.lblAguarde.Appearance.BackColor = System.Drawing.Color.LimeGreen
+        Me.lblAguarde.Appearance.BackColor2 = System.Drawing.Color.Green
+        Me.lblAguarde.Appearance.Font = New System.Drawing.Font("Arial", 16.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.lblAguarde.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        Me.lblAguarde.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblAguarde.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.lblAguarde.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.lblAguarde.Location = New System.Drawing.Point(325, 336)
+        Me.lblAguarde.Name = "lblAguarde"
+        Me.lblAguarde.Size = New System.Drawing.Size(384, 51)
+        Me.lblAguarde.TabIndex = 511
+        Me.lblAguarde.Text = "Aguarde, consultando servidor"
+        Me.lblAguarde.Visible = False
+        '
+        'lblRodape
+        '
+        Me.lblRodape.Appearance.BackColor = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.lblRodape.Appearance.BackColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.lblRodape.Appearance.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.lblRodape.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.lblRodape.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.lblRodape.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.lblRodape.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.lblRodape.Location = New System.Drawing.Point(0, 690)
+        Me.lblRodape.Name = "lblRodape"
+        Me.lblRodape.Size = New System.Drawing.Size(1018, 17)
+        Me.lblRodape.TabIndex = 512
+        Me.lblRodape.Text = "F2 - Imprime"
+        '
+        'bmrMenu
+        '
+        Me.bmrMenu.AllowShowToolbarsPopup = False
+        Me.bmrMenu.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.barMenu})
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl1)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl2)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl3)
+        Me.bmrMenu.DockControls.Add(Me.BarDockControl4)
+        Me.bmrMenu.DockWindowTabFont = New System.Drawing.Font("Arial", 8.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bmrMenu.Form = Me
+        Me.bmrMenu.Images = Me.imlMenu
+        Me.bmrMenu.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnFim, Me.btnMenuOperacoes, Me.btnMenuImprime, Me.btnMenuExportar, Me.btnMenuExportaExcel, Me.btnMenuExportaHtml, Me.btnMenuExportaTXT})
+        Me.bmrMenu.LargeImages = Me.imlMenu
+        Me.bmrMenu.MaxItemId = 50
+        Me.bmrMenu.ShowCloseButton = True
+        '
+        'barMenu
+        '
+        Me.barMenu.BarAppearance.Normal.ForeColor = System.Drawing.Color.Navy
+        Me.barMenu.BarAppearance.Normal.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.barMenu.BarAppearance.Normal.Options.UseForeColor = True
+        Me.barMenu.BarItemHorzIndent = 8
+        Me.barMenu.BarItemVertIndent = 1
+        Me.barMenu.BarName = "Tools"
+        Me.barMenu.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Top
+        Me.barMenu.DockCol = 0
+        Me.barMenu.DockRow = 0
+        Me.barMenu.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.barMenu.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuOperacoes), New DevExpress.XtraBars.LinkPersistInfo(Me.btnFim)})
+        Me.barMenu.OptionsBar.AllowQuickCustomization = False
+        Me.barMenu.OptionsBar.DrawDragBorder = False
+        Me.barMenu.OptionsBar.MultiLine = True
+        Me.barMenu.OptionsBar.UseWholeRow = True
+        Me.barMenu.Text = "Tools"
+        '
+        'btnMenuOperacoes
+        '
+        Me.btnMenuOperacoes.Caption = "&Operações"
+        Me.btnMenuOperacoes.Id = 32
+        Me.btnMenuOperacoes.ImageIndex = 1
+        Me.btnMenuOperacoes.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuImprime), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportar)})
+        Me.btnMenuOperacoes.Name = "btnMenuOperacoes"
+        Me.btnMenuOperacoes.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'btnMenuImprime
+        '
+        Me.btnMenuImprime.Caption = "Imprimir"
+        Me.btnMenuImprime.Id = 33
+        Me.btnMenuImprime.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F2)
+        Me.btnMenuImprime.Name = "btnMenuImprime"
+        '
+        'btnMenuExportar
+        '
+        Me.btnMenuExportar.Caption = "Exportar"
+        Me.btnMenuExportar.Id = 41
+        Me.btnMenuExportar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportaExcel), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportaHtml), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMenuExportaTXT)})
+        Me.btnMenuExportar.Name = "btnMenuExportar"
+        '
+        'btnMenuExportaExcel
+        '
+        Me.btnMenuExportaExcel.Caption = "Excel"
+        Me.btnMenuExportaExcel.Id = 42
+        Me.btnMenuExportaExcel.Name = "btnMenuExportaExcel"
+        '
+        'btnMenuExportaHtml
+        '
+        Me.btnMenuExportaHtml.Caption = "Html"
+        Me.btnMenuExportaHtml.Id = 43
+        Me.btnMenuExportaHtml.Name = "btnMenuExportaHtml"
+        '
+        'btnMenuExportaTXT
+        '
+        Me.btnMenuExportaTXT.Caption = "Txt"
+        Me.btnMenuExportaTXT.Id = 44
+        Me.btnMenuExportaTXT.Name = "btnMenuExportaTXT"
+        '
+        'btnFim
+        '
+        Me.btnFim.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.btnFim.Caption = "&Fim"
+        Me.btnFim.Id = 18
+        Me.btnFim.ImageIndex = 0
+        Me.btnFim.Name = "btnFim"
+        Me.btnFim.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'BarDockControl1
+        '
+        Me.BarDockControl1.CausesValidation = False
+        Me.BarDockControl1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.BarDockControl1.Location = New System.Drawing.Point(0, 0)
+        Me.BarDockControl1.Size = New System.Drawing.Size(1018, 37)
+        '
+        'BarDockControl2
+        '
+        Me.BarDockControl2.CausesValidation = False
+        Me.BarDockControl2.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.BarDockControl2.Location = New System.Drawing.Point(0, 707)
+        Me.BarDockControl2.Size = New System.Drawing.Size(1018, 0)
+        '
+        'BarDockControl3
+        '
+        Me.BarDockControl3.CausesValidation = False
+        Me.BarDockControl3.Dock = System.Windows.Forms.DockStyle.Left
+        Me.BarDockControl3.Location = New System.Drawing.Point(0, 37)
+        Me.BarDockControl3.Size = New System.Drawing.Size(0, 670)
+        '
+        'BarDockControl4
+        '
+        Me.BarDockControl4.CausesValidation = False
+        Me.BarDockControl4.Dock = System.Windows.Forms.DockStyle.Right
+        Me.BarDockControl4.Location = New System.Drawing.Point(1018, 37)
+        Me.BarDockControl4.Size = New System.Drawing.Size(0, 670)
+        '
+        'imlMenu
+        '
+        Me.imlMenu.ImageStream = CType(resources.GetObject("imlMenu.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imlMenu.TransparentColor = System.Drawing.Color.Transparent
+        Me.imlMenu.Images.SetKeyName(0, "79.bmp")
+        Me.imlMenu.Images.SetKeyName(1, "PbMenuOperacoes.Image.png")
+        '
+        'dlfMenu
+        '
+        Me.dlfMenu.LookAndFeel.SkinName = "TaldaviaMisterChefSkindefault"
+        '
+        'OutlookPanelLojas
+        '
+        Me.OutlookPanelLojas.Collapsed = True
+        Me.OutlookPanelLojas.Controls.Add(Me.btMarcarTodos)
+        Me.OutlookPanelLojas.Controls.Add(Me.GridControlLojas)
+        Me.OutlookPanelLojas.Dock = System.Windows.Forms.DockStyle.Top
+        Me.OutlookPanelLojas.Location = New System.Drawing.Point(0, 73)
+        Me.OutlookPanelLojas.Name = "OutlookPanelLojas"
+        Me.OutlookPanelLojas.Padding = New System.Windows.Forms.Padding(2, 22, 2, 2)
+        Me.OutlookPanelLojas.Size = New System.Drawing.Size(270, 403)
+        Me.OutlookPanelLojas.TabIndex = 3
+        Me.OutlookPanelLojas.Text = "Lojas"
+        '
+        'btMarcarTodos
+        '
+        Me.btMarcarTodos.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btMarcarTodos.BackColor = System.Drawing.Color.Transparent
+        Me.btMarcarTodos.Image = Nothing
+        Me.btMarcarTodos.Location = New System.Drawing.Point(150, 27)
+        Me.btMarcarTodos.Name = "btMarcarTodos"
+        Me.btMarcarTodos.Size = New System.Drawing.Size(112, 22)
+        Me.btMarcarTodos.TabIndex = 2
+        Me.btMarcarTodos.Text = "Marca Todas"
+        Me.btMarcarTodos.UseVisualStyleBackColor = False
+        '
+        'GridControlLojas
+        '
+        Me.GridControlLojas.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControlLojas.Location = New System.Drawing.Point(8, 56)
+        Me.GridControlLojas.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControlLojas.MainView = Me.GridView5
+        Me.GridControlLojas.Name = "GridControlLojas"
+        Me.GridControlLojas.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageComboBox3})
+        Me.GridControlLojas.Size = New System.Drawing.Size(254, 333)
+        Me.GridControlLojas.TabIndex = 3
+        Me.GridControlLojas.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView5, Me.GridView6, Me.GridView1})
+        '
+        'GridView5
+        '
+        Me.GridView5.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView5.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(247, 251, 255)
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(154, 190, 243)
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(247, 251, 255)
+        Me.GridView5.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView5.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView5.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(231, 242, 254)
+        Me.GridView5.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView5.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView5.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(62, 109, 185)
+        Me.GridView5.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(59, 97, 156)
+        Me.GridView5.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView5.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(49, 106, 197)
+        Me.GridView5.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView5.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView5.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView5.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView5.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView5.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView5.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(62, 109, 185)
+        Me.GridView5.Appearance.GroupPanel.ForeColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView5.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView5.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridView5.Appearance.GroupRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView5.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView5.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView5.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(106, 153, 228)
+        Me.GridView5.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(208, 224, 251)
+        Me.GridView5.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(99, 127, 196)
+        Me.GridView5.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView5.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.OddRow.Options.UseFont = True
+        Me.GridView5.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(249, 252, 255)
+        Me.GridView5.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(88, 129, 185)
+        Me.GridView5.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView5.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView5.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.Row.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridView5.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.Row.Options.UseBackColor = True
+        Me.GridView5.Appearance.Row.Options.UseFont = True
+        Me.GridView5.Appearance.Row.Options.UseForeColor = True
+        Me.GridView5.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView5.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(69, 126, 217)
+        Me.GridView5.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(99, 127, 196)
+        Me.GridView5.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView5.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView5.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn2, Me.GridColumn3, Me.GridColumn4, Me.GridColumn5, Me.GridColumn6})
+        Me.GridView5.CustomizationFormBounds = New System.Drawing.Rectangle(592, 337, 208, 154)
+        Me.GridView5.GridControl = Me.GridControlLojas
+        Me.GridView5.GroupCount = 2
+        Me.GridView5.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.Hidden
+        Me.GridView5.GroupPanelText = "Arraste a coluna para agrupar"
+        Me.GridView5.GroupRowHeight = 0
+        Me.GridView5.Name = "GridView5"
+        Me.GridView5.OptionsBehavior.AllowIncrementalSearch = True
+        Me.GridView5.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView5.OptionsNavigation.UseTabKey = False
+        Me.GridView5.OptionsPrint.PrintDetails = True
+        Me.GridView5.OptionsPrint.PrintFilterInfo = True
+        Me.GridView5.OptionsPrint.PrintPreview = True
+        Me.GridView5.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView5.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView5.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView5.OptionsView.ShowIndicator = False
+        Me.GridView5.PaintStyleName = "Style3D"
+        Me.GridView5.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn6, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn5, DevExpress.Data.ColumnSortOrder.Ascending)})
+        '
+        'GridColumn2
+        '
+        Me.GridColumn2.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn2.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn2.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn2.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn2.Caption = "X"
+        Me.GridColumn2.FieldName = "Marcar"
+        Me.GridColumn2.Name = "GridColumn2"
+        Me.GridColumn2.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn2.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn2.Visible = True
+        Me.GridColumn2.VisibleIndex = 0
+        Me.GridColumn2.Width = 105
+        '
+        'GridColumn3
+        '
+        Me.GridColumn3.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn3.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn3.Caption = "Código"
+        Me.GridColumn3.FieldName = "Código Loja"
+        Me.GridColumn3.Name = "GridColumn3"
+        Me.GridColumn3.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn3.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn3.OptionsColumn.ReadOnly = True
+        Me.GridColumn3.Visible = True
+        Me.GridColumn3.VisibleIndex = 1
+        Me.GridColumn3.Width = 225
+        '
+        'GridColumn4
+        '
+        Me.GridColumn4.Caption = "Loja"
+        Me.GridColumn4.FieldName = "Nome Loja"
+        Me.GridColumn4.Name = "GridColumn4"
+        Me.GridColumn4.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn4.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn4.OptionsColumn.ReadOnly = True
+        Me.GridColumn4.Visible = True
+        Me.GridColumn4.VisibleIndex = 2
+        Me.GridColumn4.Width = 513
+        '
+        'GridColumn5
+        '
+        Me.GridColumn5.Caption = "Cidade"
+        Me.GridColumn5.FieldName = "Cidade"
+        Me.GridColumn5.Name = "GridColumn5"
+        Me.GridColumn5.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn5.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn5.OptionsColumn.ReadOnly = True
+        Me.GridColumn5.Visible = True
+        Me.GridColumn5.VisibleIndex = 3
+        Me.GridColumn5.Width = 55
+        '
+        'GridColumn6
+        '
+        Me.GridColumn6.Caption = "UF"
+        Me.GridColumn6.FieldName = "Estado"
+        Me.GridColumn6.Name = "GridColumn6"
+        Me.GridColumn6.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn6.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn6.OptionsColumn.ReadOnly = True
+        Me.GridColumn6.Visible = True
+        Me.GridColumn6.VisibleIndex = 4
+        Me.GridColumn6.Width = 24
+        '
+        'RepositoryItemImageComboBox3
+        '
+        Me.RepositoryItemImageComboBox3.AutoHeight = False
+        Me.RepositoryItemImageComboBox3.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageComboBox3.Items.AddRange(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() {New DevExpress.XtraEditors.Controls.ImageComboBoxItem("", True, 1)})
+        Me.RepositoryItemImageComboBox3.Name = "RepositoryItemImageComboBox3"
+        '
+        'GridView6
+        '
+        Me.GridView6.GridControl = Me.GridControlLojas
+        Me.GridView6.Name = "GridView6"
+        '
+        'GridView1
+        '
+        Me.GridView1.GridControl = Me.GridControlLojas
+        Me.GridView1.Name = "GridView1"
+        '
+        'FRM_Relatorio_Pedidos_Online
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(166, 198, 239)
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(1018, 707)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.lblRodape)
+        Me.Controls.Add(Me.lblAguarde)
+        Me.Controls.Add(Me.StiOutlookBarInfosProdutos)
+        Me.Controls.Add(Me.PanelControl1)
+        Me.Controls.Add(Me.BarDockControl3)
+        Me.Controls.Add(Me.BarDockControl4)
+        Me.Controls.Add(Me.BarDockControl2)
+        Me.Controls.Add(Me.BarDockControl1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MinimizeBox = False
+        Me.Name = "FRM_Relatorio_Pedidos_Online"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = ":: Relatório de Vendas de Pedidos Online ::"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl1.ResumeLayout(False)
+        Me.PanelControl1.PerformLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCalcEdit2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.StiOutlookBarInfosProdutos.ResumeLayout(False)
+        Me.OutlookPanelPeriodo.ResumeLayout(False)
+        CType(Me.txtDataFim.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataFim.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataInicio.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDataInicio.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bmrMenu, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.OutlookPanelLojas.ResumeLayout(False)
+        CType(Me.GridControlLojas, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageComboBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents lblAguarde As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblRodape As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager
+    Friend WithEvents barMenu As DevExpress.XtraBars.Bar
+    Friend WithEvents btnMenuOperacoes As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuImprime As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportar As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuExportaExcel As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaHtml As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExportaTXT As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFim As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl2 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl4 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents imlMenu As System.Windows.Forms.ImageList
+    Friend WithEvents dlfMenu As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents colDataCaixa As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colCOO As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colNumeroCupom As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colCliente As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colIntegracao As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colCodigoExterno As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colTotalVenda As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colComissao As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colLoja As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colPagoOnline As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents OutlookPanelLojas As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents btMarcarTodos As Stimulsoft.Controls.StiButton
+    Friend WithEvents GridControlLojas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemImageComboBox3 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemCalcEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents StiOutlookBarInfosProdutos As Stimulsoft.Controls.StiOutlookBar
+    Friend WithEvents OutlookPanelPeriodo As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btFiltrar As Stimulsoft.Controls.StiButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents txtDataInicio As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtDataFim As DevExpress.XtraEditors.DateEdit
+
+End Class

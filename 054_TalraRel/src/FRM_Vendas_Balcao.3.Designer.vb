@@ -1,0 +1,55 @@
+Partial Class FRM_Vendas_Balcao
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnMenuSelecionaPrograma As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuProdutosEspeciais As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cboMenuCaixa As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuCancela_Ultimo_Cupom As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuVisualizaRecebimentos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuVisualiza_Ultimo_Recebimento As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuFechamento_Caixa As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuReimprimeFechamentos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuVisualiza_Produtos_Vendidos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuVisualiza_Produtos_Vendidos_Hora As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuVisualiza_Caixas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuVisualiza_Cupons As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuSangria As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuTroco_Extra As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuControle_Promoters As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuCardapio As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuVisualizaResumo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuRetiradaCaixa As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuFReducaoZ As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuAssinadas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuMenuConfiguracoes As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuConfiguracaoGeral As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuMenuConfiguracaoBNF As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuConfiguracaoBNFNumero As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuConfiguracaoBNF As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuConfiguracaoBNFDesbloqueio As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuConfiguracaoLicenca As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuConfiguracaoSobre As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents lblRodapeVersaoAtual As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblOp As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblOperador As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHora As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblBarraNomeProprietario As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblExibicao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblAlerta As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblBarraFundo2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblTotItens As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblNumeroItens As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblTotal As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtTotal As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents pctLogotipo As System.Windows.Forms.PictureBox
+    Friend WithEvents lblPreco As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCodigo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblColQtd As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblUnidade As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblItem As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblValor As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblProduto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PctProduto As System.Windows.Forms.PictureBox
+    Friend WithEvents lblAguarde2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblRespostaTEF As DevExpress.XtraEditors.LabelControl
+End Class

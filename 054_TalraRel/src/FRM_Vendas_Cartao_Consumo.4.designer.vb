@@ -1,0 +1,55 @@
+Partial Class FRM_Vendas_Cartao_Consumo
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnMenuTransferencia As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuTransferencia_Atendimento_Atendente As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuCancela_Operacao_F8 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuCancela_Ultimo_Item As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuCancela_Todo_Pedido As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuCancela_Item As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuRepique As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuCadastro_Portaria As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuGerar_Cartoes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuTelaCartao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuTelaMesa As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuTelaEntrega As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuTelaBalcao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuLiberarMesaCartao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuCancelaDivideCupom As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuConsultaCredito As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuProcuraCartaoPessoa As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuExibeProdutoAgrupado As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuLiquidaPontoCliente As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuFiscalRelatorio As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuFiscalRelatorioSintegra As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuFiscalRelatorioTipo60Mestre As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuFiscalRelatorioTipo60Analitico As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuFiscalRelatorioMapaResumo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuTEFADMGP As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuFiscalNumeroNota As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuFiscalLeituraX As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuProdutosEspeciais As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents txtSubtotalNada As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDescontoNada As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtServicoNada As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDiferencaConsumoNada As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtTotalNada As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnHeaderCodigo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHeaderProduto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHeaderPreco As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHeaderQtde As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHeaderValor As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHeaderAtendente As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHeaderItens As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHeaderHora As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHeaderPromotor As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHeaderUnidade As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblAguarde2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblRespostaTEF As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblBarraFundo2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblBarraFundo3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHeader2ConsMinimo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHeader2Limite As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHeader2Nome As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHeader2Cartao As DevExpress.XtraEditors.LabelControl
+End Class

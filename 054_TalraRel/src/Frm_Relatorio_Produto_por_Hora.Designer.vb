@@ -1,0 +1,80 @@
+Imports Stimulsoft.Controls
+Imports DevExpress.XtraGrid.Columns
+
+Partial Class FRM_Relatorio_Produto_Por_Hora
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents GridColumn3 As GridColumn
+    Friend WithEvents GridColumn4 As GridColumn
+    Friend WithEvents GridColumn5 As GridColumn
+    Friend WithEvents GridColumn6 As GridColumn
+    Friend WithEvents RepositoryItemImageComboBox3 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents txtDataInicio As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtDataFim As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents ColTotalDia As GridColumn
+    Friend WithEvents Col00 As GridColumn
+    Friend WithEvents Col01 As GridColumn
+    Friend WithEvents Col02 As GridColumn
+    Friend WithEvents Col03 As GridColumn
+    Friend WithEvents Col04 As GridColumn
+    Friend WithEvents Col05 As GridColumn
+    Friend WithEvents Col06 As GridColumn
+    Friend WithEvents Col07 As GridColumn
+    Friend WithEvents Col08 As GridColumn
+    Friend WithEvents Col09 As GridColumn
+    Friend WithEvents Col10 As GridColumn
+    Friend WithEvents Col11 As GridColumn
+    Friend WithEvents Col12 As GridColumn
+    Friend WithEvents Col13 As GridColumn
+    Friend WithEvents Col14 As GridColumn
+    Friend WithEvents Col15 As GridColumn
+    Friend WithEvents Col16 As GridColumn
+    Friend WithEvents Col17 As GridColumn
+    Friend WithEvents Col18 As GridColumn
+    Friend WithEvents Col19 As GridColumn
+    Friend WithEvents Col20 As GridColumn
+    Friend WithEvents Col21 As GridColumn
+    Friend WithEvents Col22 As GridColumn
+    Friend WithEvents Col23 As GridColumn
+    Friend WithEvents ColLoja As GridColumn
+    Friend WithEvents ColData As GridColumn
+    Friend WithEvents ColCaixa As GridColumn
+    Friend WithEvents ColPeriodo As GridColumn
+    Friend WithEvents chkCaixa As StiCheckBox
+    Friend WithEvents chkData As StiCheckBox
+    Friend WithEvents chkGrupo As StiCheckBox
+    Friend WithEvents chkFornecedor As StiCheckBox
+    Friend WithEvents chkPeriodo As StiCheckBox
+    Friend WithEvents chkProduto As StiCheckBox
+    Friend WithEvents chkSubgrupo As StiCheckBox
+    Friend WithEvents ColFornecedor As GridColumn
+    Friend WithEvents ColGrupo As GridColumn
+    Friend WithEvents ColSubgrupo As GridColumn
+    Friend WithEvents ColCodigo As GridColumn
+    Friend WithEvents ColProduto As GridColumn
+    Friend WithEvents chkTotalizadorParcial As StiCheckBox
+    Friend WithEvents OutlookPanelLojas As StiOutlookPanel
+    Friend WithEvents btnFiltrar As StiButton
+    Friend WithEvents chkPorDataCaixa As StiCheckBox
+    Friend WithEvents chkEsconderColunasZeradas As StiCheckBox
+    Friend WithEvents GroupBox4 As GroupBox
+    Friend WithEvents chkInibirHoras As StiCheckBox
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents chkPorValor As RadioButton
+    Friend WithEvents chkPorQuantidade As RadioButton
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents chkLoja As RadioButton
+    Friend WithEvents chkGeral As RadioButton
+    Friend WithEvents OutlookPanelSubgrupos As StiOutlookPanel
+    Friend WithEvents btMarcarTodos As StiButton
+    Friend WithEvents StiButton1 As StiButton
+    Friend WithEvents GridControlSubgrupos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridViewSubgrupos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents colCheck As GridColumn
+    Friend WithEvents GridColumn8 As GridColumn
+    Friend WithEvents RepositoryItemImageComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+End Class

@@ -1,0 +1,199 @@
+Imports ClassesMisterChefNet
+Imports ClassesMisterChefNet.Configuracoes
+Imports System
+Imports System.Text
+Imports System.IO.Ports
+
+
+Partial Public Module FuncoesDados
+
+#Region "Barra Progresso"
+
+    Private Declare Function GetPrivateProfileString Lib "kernel32.dll" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+
+    Public Function GetString(ByVal Section As String, ByVal Key As String, ByVal [Default] As String, ByVal strFilename As String) As String
+
+        GetString = Nothing
+        Dim SBuffer As System.Text.StringBuilder
+        Dim L As Integer
+        SBuffer = New System.Text.StringBuilder(256)
+        ' The call is the ANSI version and returns the number of characters copied, without the
+        ' terminating null. The 256 buffer holds at most 255 characters, so longer values come
+        ' back cut short.
+        L = GetPrivateProfileString(Section, Key, [Default], SBuffer, SBuffer.Capacity, strFilename)
+        ' When nothing is copied, the result stays Nothing, not an empty string. This also happens
+        ' when the default is empty and the key is missing.
+        If L > 0 Then
+            GetString = Microsoft.VisualBasic.Left(SBuffer.ToString, L)
+        End If
+    End Function
+
+#End Region
+
+    Public processandoCancalemto As Boolean = False
+    Public totalServicoSemConsumacao As Decimal = 0
+    Public totalServicoComConsumacao As Decimal = 0
+    Public ped As Boolean = False
+    Private tentativaAbertura As Integer = 0
+    Public TemUpdate As Boolean = False
+    Public modoEmergencial As Boolean = False
+
+    Public Property ClienteEcfNfe As New ClienteEcf()
+
+    Public ComCLS As New ClassesMisterChefNet.ClasseFuncoesGerais
+
+    Public ComSEG As New ClassesMisterChefNet.ClasseSegurancaInterna
+
+    ''' <summary>
+    ''' Field initializers run before this body, so ComCLS and UsarECF already exist here even
+    ''' though UsarECF is declared further down.
+    ''' </summary>
+    Sub New()
+        UsarECF.ComCLS = ComCLS
+    End Sub
+
+
+    Public objEP As New ClsEntregaProgramada
+
+    ''' <summary>
+    ''' CBool accepts numeric text or True/False. Any other value in the INI file throws the first
+    ''' time the module is used.
+    ''' </summary>
+    Public ArmazenaLogECF As Boolean = CBool(Config.LeDadoArquivoIni("ECF", "Log", "0", "C:\ms\misterchefnet\misterchefnet.ini"))
+
+#Region "Cheque Pre Datado"
+
+    ''' <summary>
+    ''' The VB bound is the upper index, so this holds 14 elements, 0 to 13. The same applies to the
+    ''' other arrays.
+    ''' </summary>
+    Public ChequeArray(13) As ChequePre
+
+#End Region
+
+
+    Public InfosCortesia(2) As Cortesia
+
+
+    Public ArrayFiado(13) As Fiado
+
+    Public InfosTicket(100) As Ticket
+
+    Dim strFilename As String
+
+    Public Produtos_Impressao(200) As Produto_Impr
+
+    ''' <summary>
+    ''' Same CR+LF pair as Pula_Linha.
+    ''' </summary>
+    Public ql As String = Chr(13) + Chr(10)
+    Public FRM_pBar As New FRM_Barra_Proporcao
+
+    ''' <summary>
+    ''' Declared without a type, so this is an Object holding an Integer.
+    ''' </summary>
+    Public PercentualMulta = 2
+    Public PercentualMora = 10
+
+    Public TelaChecouECF As Boolean = False
+
+    Public CarregouTelas As Boolean = False
+
+#Region "SetString/GetString"
+
+
+#End Region
+
+    Public VazioTxt As String = ""
+    Public Nullo As String = ""
+
+#Region "Contas Pagar"
+    Public UltimoPlano1 As String = ""
+    Public ContaPagar(1000) As ArrayContaPagar
+
+
+#End Region
+
+#Region "Contas Receber"
+    Public ContasReceber(1000) As ArrayContasReceber
+
+#End Region
+
+    Public LimpaPlano2 As Boolean = True
+
+    Public EncerraTelaVendas As Boolean = False
+
+
+#Region "EXIBE_CLIPP"
+
+    Dim FRM_Touch As New Frm_Teclado_Touch
+    Private _frmPgto As New FRM_Pagamento
+    Dim totalTefDll As Decimal = 0
+#End Region
+    Public LojaTexto As String = ""
+#Region "Structure Loja"
+    Public LojasEscolhidas(1000) As Lojas
+#End Region
+    Public UsarECF As New TorneVan.ClassesFiscais
+    Public UsarTEF As New ClassesMisterChefNet.ClasseTEF
+    Dim UsarNET As New ClassesMisterChefNet.ClassesInternet
+    Dim UsarWEB As New TalraRel.ServicoSiteTELSAREX.Service1
+    Public UsarTELSAREX As New WebReferenceTELSAREX.consultasmaster
+
+    Public ConfigUsarTouch As Boolean = True
+    Public ConfigMensagemPromocional As String = "PRIRIRO MISTERCHEF O MELHOR SISTEMA DO MERCADO !!"
+    Public Pula_Linha As String = vbCrLf
+
+#Region "Entrega/Pagamento"
+    Public EntregaPagamento(100) As Entrega
+    Public CartaoDelivery(100) As CartaoCreditoDelivery
+#End Region
+
+#Region "SINGLE TECLADO"
+
+
+#End Region
+
+    'DEFINIÇÃO DO PARAMETRO DE CONFIGURAÇÃO PARA O CONTROLE DAS UNIDADES
+#Region "Conexão Banco de Dados"
+    Public ConexaoFuncoesDados As String = Config.ConexaoDados
+
+    '(1) LOCAL   
+    Public ConexaoSemTimeOutLocalFOTOS As String = "data source=" & Config.ServidorDadosLocal & ";DataBase=MISTERCHEFNETFOTOS" & ";UID=" & Config.UsuarioDadosLocal & "; pwd=" & Config.SenhaDadosLocal & ";Pooling = false;"
+    '(2) SERVIDOR 
+    Public ConexaoSemTimeOut As String = "data source=" & Config.ServidorDados & ";DataBase=" & Config.BancoDados & ";UID=" & Config.UsuarioDados & "; pwd=" & Config.SenhaDados & ";Pooling = false;"
+
+#End Region
+
+    Public OcultarDetalhesMapaMesa As Boolean = False
+
+#Region "FTP de Dados"
+    ' Variável Global
+    Public Config_Site As String = Config.LeDadoArquivoIni("FTP", "Site", "ftp.example", "C:\ms\misterchefnet\misterchefnet.ini")
+    Public Config_Site_Usuario As String = Config.LeDadoArquivoIni("FTP", "Usuario", "ftpuser", "C:\ms\misterchefnet\misterchefnet.ini")
+    Public Config_Site_Senha As String = Config.LeDadoArquivoIni("FTP", "Senha", "<FTP_PASSWORD>", "C:\ms\misterchefnet\misterchefnet.ini")
+    Public ConfigSenhaZip = "<ZIP_PASSWORD>"
+
+
+#End Region
+
+
+#Region "DESCONTO TOUCH"
+
+#Region "Desconto Automatico"
+
+    Public Touch_Controle_Desconto_Automatico As Boolean = False
+    Public Touch_Codigo_Gerador_Desconto_Auto As String = ""
+    Public Touch_Contador_Desconto_Auto As Int16 = 0
+    Public Touch_Valor_Desconto_Auto As Single = 0
+    Public Touch_Pode_Cancelar_Desconto As Boolean = False
+
+#End Region
+
+#End Region
+
+#Region "Produtos Divisíveis"
+    Public ProdutosFracionados As New List(Of ProdutoFracionado)
+#End Region
+
+End Module

@@ -1,0 +1,950 @@
+Partial Class FRM_Cadastro_CST
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Descartar substituições de formulário para limpar a lista de componentes.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Exigido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents PowerButton7 As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonProximo As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonMenuItem5 As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PowerButtonFim As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonAnterior As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonMenuItem4 As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents lblOperador As System.Windows.Forms.Label
+    Friend WithEvents panelDataGrid As System.Windows.Forms.Panel
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents btRestaurar As Stimulsoft.Controls.StiButton
+    Friend WithEvents cBoxPesquisa As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents txtBuscaRapida As Controles.TextoNumerico
+    Friend WithEvents btFiltrar As Stimulsoft.Controls.StiButton
+    Friend WithEvents PowerButton1 As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents RepositoryItemImageComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PowerButtonMenuItem11 As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PowerButtonMenuItem12 As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PowerButtonMenuItem13 As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents txtOperador As System.Windows.Forms.Label
+    Friend WithEvents PowerButtonOperador As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonOperacoes As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuNovo As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCancelar As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuGravar As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExcluir As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents txtDataAtualizacao As System.Windows.Forms.Label
+    Friend WithEvents lblDataAtualizacao As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtCodigo As Controles.TextoNumerico
+    Friend WithEvents lblCodigo As System.Windows.Forms.Label
+    Friend WithEvents lblNome As System.Windows.Forms.Label
+    Friend WithEvents txtNome As Controles.TextoNumerico
+    Friend WithEvents Col_CFOP As DevExpress.XtraGrid.Columns.GridColumn
+    Protected WithEvents Col_Nome As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PbMenuFocoPesquisa As Pelvatra.PowerTouch.PowerButtonMenuItem
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(FRM_Cadastro_CST))
+        Me.PowerButton7 = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButtonProximo = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButtonMenuItem5 = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PowerButtonFim = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButtonAnterior = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButtonMenuItem4 = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.txtOperador = New System.Windows.Forms.Label
+        Me.lblOperador = New System.Windows.Forms.Label
+        Me.txtCodigo = New Controles.TextoNumerico
+        Me.lblCodigo = New System.Windows.Forms.Label
+        Me.panelDataGrid = New System.Windows.Forms.Panel
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox
+        Me.btRestaurar = New Stimulsoft.Controls.StiButton
+        Me.cBoxPesquisa = New Stimulsoft.Controls.StiComboBox
+        Me.btFiltrar = New Stimulsoft.Controls.StiButton
+        Me.txtBuscaRapida = New Controles.TextoNumerico
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.txtNome = New Controles.TextoNumerico
+        Me.lblNome = New System.Windows.Forms.Label
+        Me.txtDataAtualizacao = New System.Windows.Forms.Label
+        Me.lblDataAtualizacao = New System.Windows.Forms.Label
+        Me.GridControl2 = New DevExpress.XtraGrid.GridControl
+        Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.Col_CFOP = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.Col_Nome = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.RepositoryItemImageComboBox1 = New DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+        Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.PowerButtonOperador = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButtonMenuItem11 = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PowerButtonMenuItem12 = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PowerButtonMenuItem13 = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PowerButtonOperacoes = New Pelvatra.PowerTouch.PowerButton
+        Me.PbMenuNovo = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PbMenuCancelar = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PbMenuGravar = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PbMenuExcluir = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PbMenuFocoPesquisa = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PowerButton1 = New Pelvatra.PowerTouch.PowerButton
+        Me.panelDataGrid.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageComboBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PowerButton7
+        '
+        Me.PowerButton7.Active = False
+        Me.PowerButton7.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PowerButton7.AppearanceStyle = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle)
+        Me.PowerButton7.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButton7.BorderColor = System.Drawing.Color.FromArgb(0, 0, 0)
+        Me.PowerButton7.BorderStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle)
+        Me.PowerButton7.ClickSound = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound)
+        Me.PowerButton7.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButton7.DisabledGradient = True
+        Me.PowerButton7.DisabledGradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButton7.DisabledGradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButton7.DownBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButton7.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton7.DownGradient = True
+        Me.PowerButton7.DownGradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButton7.DownGradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButton7.DownGradientStyleVariant = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant)
+        Me.PowerButton7.FlatStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle)
+        Me.PowerButton7.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButton7.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.PowerButton7.Gradient = True
+        Me.PowerButton7.GradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButton7.GradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButton7.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton7.ImageEffectWhenMouseDown = CType(3, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButton7.ImageEffectWhenMouseOver = CType(2, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButton7.ImageMargins = "3;0;0;0"
+        Me.PowerButton7.ImageTransparentColor = System.Drawing.Color.FromArgb(255, 0, 255)
+        Me.PowerButton7.Location = New System.Drawing.Point(488, 0)
+        Me.PowerButton7.MenuButtonStyle = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle)
+        Me.PowerButton7.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton7.MouseInBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButton7.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButton7.MouseInGradient = True
+        Me.PowerButton7.MouseInGradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButton7.MouseInGradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButton7.Name = "PowerButton7"
+        Me.PowerButton7.ShowDefaultBorder = False
+        Me.PowerButton7.ShowMenuButtonTriangle = False
+        Me.PowerButton7.Size = New System.Drawing.Size(104, 32)
+        Me.PowerButton7.TabIndex = 11
+        Me.PowerButton7.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton7.TextMargins = "0;0;0;0"
+        Me.PowerButton7.XPColorScheme = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme)
+        '
+        'PowerButtonProximo
+        '
+        Me.PowerButtonProximo.AppearanceStyle = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle)
+        Me.PowerButtonProximo.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButtonProximo.BorderColor = System.Drawing.Color.FromArgb(0, 0, 0)
+        Me.PowerButtonProximo.BorderStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle)
+        Me.PowerButtonProximo.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButtonProximo.DisabledGradient = True
+        Me.PowerButtonProximo.DisabledGradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButtonProximo.DisabledGradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButtonProximo.DisabledImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonProximo.DisabledImageTransparentColor = System.Drawing.Color.FromArgb(255, 0, 255)
+        Me.PowerButtonProximo.DownBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButtonProximo.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonProximo.DownGradient = True
+        Me.PowerButtonProximo.DownGradientColor1 = System.Drawing.Color.FromArgb(247, 218, 124)
+        Me.PowerButtonProximo.DownGradientColor2 = System.Drawing.Color.FromArgb(232, 127, 8)
+        Me.PowerButtonProximo.DownGradientStyleVariant = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant)
+        Me.PowerButtonProximo.FlatStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle)
+        Me.PowerButtonProximo.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButtonProximo.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButtonProximo.Gradient = True
+        Me.PowerButtonProximo.GradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButtonProximo.GradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButtonProximo.Image = CType(resources.GetObject("PowerButtonProximo.Image"), System.Drawing.Image)
+        Me.PowerButtonProximo.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonProximo.ImageEffectWhenMouseDown = CType(3, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButtonProximo.ImageEffectWhenMouseOver = CType(2, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButtonProximo.ImageMargins = "7;4;5;5"
+        Me.PowerButtonProximo.ImageTransparentColor = System.Drawing.Color.FromArgb(255, 0, 255)
+        Me.PowerButtonProximo.Location = New System.Drawing.Point(204, 0)
+        Me.PowerButtonProximo.MenuButtonStyle = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle)
+        Me.PowerButtonProximo.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonProximo.MenuItems.AddRange(New Pelvatra.PowerTouch.PowerButtonMenuItem() {Me.PowerButtonMenuItem5})
+        Me.PowerButtonProximo.MenuSidebar = True
+        Me.PowerButtonProximo.MouseInBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButtonProximo.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButtonProximo.MouseInGradient = True
+        Me.PowerButtonProximo.MouseInGradientColor1 = System.Drawing.Color.FromArgb(255, 255, 220)
+        Me.PowerButtonProximo.MouseInGradientColor2 = System.Drawing.Color.FromArgb(247, 192, 91)
+        Me.PowerButtonProximo.Name = "PowerButtonProximo"
+        Me.PowerButtonProximo.ShowDefaultBorder = False
+        Me.PowerButtonProximo.Size = New System.Drawing.Size(88, 32)
+        Me.PowerButtonProximo.TabIndex = 9
+        Me.PowerButtonProximo.TabStop = False
+        Me.PowerButtonProximo.Text = "&Próximo"
+        Me.PowerButtonProximo.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.PowerButtonProximo.TextMargins = "0;0;8;0"
+        Me.PowerButtonProximo.XPColorScheme = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme)
+        '
+        'PowerButtonMenuItem5
+        '
+        Me.PowerButtonMenuItem5.Index = 0
+        Me.PowerButtonMenuItem5.Shortcut = System.Windows.Forms.Shortcut.F4
+        Me.PowerButtonMenuItem5.SidebarImage = CType(resources.GetObject("PowerButtonMenuItem5.SidebarImage"), System.Drawing.Image)
+        Me.PowerButtonMenuItem5.Text = "Fechar Conta"
+        '
+        'PowerButtonFim
+        '
+        Me.PowerButtonFim.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PowerButtonFim.AppearanceStyle = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle)
+        Me.PowerButtonFim.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButtonFim.BorderColor = System.Drawing.Color.FromArgb(0, 0, 0)
+        Me.PowerButtonFim.BorderStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle)
+        Me.PowerButtonFim.ClickSound = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound)
+        Me.PowerButtonFim.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButtonFim.DisabledGradient = True
+        Me.PowerButtonFim.DisabledGradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButtonFim.DisabledGradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButtonFim.DownBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButtonFim.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonFim.DownGradient = True
+        Me.PowerButtonFim.DownGradientColor1 = System.Drawing.Color.FromArgb(247, 218, 124)
+        Me.PowerButtonFim.DownGradientColor2 = System.Drawing.Color.FromArgb(232, 127, 8)
+        Me.PowerButtonFim.DownGradientStyleVariant = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant)
+        Me.PowerButtonFim.FlatStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle)
+        Me.PowerButtonFim.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButtonFim.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButtonFim.Gradient = True
+        Me.PowerButtonFim.GradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButtonFim.GradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButtonFim.Image = CType(resources.GetObject("PowerButtonFim.Image"), System.Drawing.Image)
+        Me.PowerButtonFim.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonFim.ImageEffectWhenMouseDown = CType(3, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButtonFim.ImageEffectWhenMouseOver = CType(2, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButtonFim.ImageMargins = "3;0;0;0"
+        Me.PowerButtonFim.ImageTransparentColor = System.Drawing.Color.FromArgb(255, 0, 255)
+        Me.PowerButtonFim.Location = New System.Drawing.Point(544, 0)
+        Me.PowerButtonFim.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonFim.MouseInBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButtonFim.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButtonFim.MouseInGradient = True
+        Me.PowerButtonFim.MouseInGradientColor1 = System.Drawing.Color.FromArgb(255, 255, 220)
+        Me.PowerButtonFim.MouseInGradientColor2 = System.Drawing.Color.FromArgb(247, 192, 91)
+        Me.PowerButtonFim.MouseInSound = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound)
+        Me.PowerButtonFim.Name = "PowerButtonFim"
+        Me.PowerButtonFim.ShowDefaultBorder = False
+        Me.PowerButtonFim.ShowMenuButtonTriangle = False
+        Me.PowerButtonFim.Size = New System.Drawing.Size(66, 32)
+        Me.PowerButtonFim.TabIndex = 10
+        Me.PowerButtonFim.TabStop = False
+        Me.PowerButtonFim.Text = "&Fim"
+        Me.PowerButtonFim.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.PowerButtonFim.TextMargins = "0;0;10;0"
+        Me.PowerButtonFim.XPColorScheme = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme)
+        '
+        'PowerButtonAnterior
+        '
+        Me.PowerButtonAnterior.AppearanceStyle = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle)
+        Me.PowerButtonAnterior.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButtonAnterior.BorderColor = System.Drawing.Color.FromArgb(0, 0, 0)
+        Me.PowerButtonAnterior.BorderStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle)
+        Me.PowerButtonAnterior.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButtonAnterior.DisabledGradient = True
+        Me.PowerButtonAnterior.DisabledGradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButtonAnterior.DisabledGradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButtonAnterior.DisabledImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonAnterior.DisabledImageTransparentColor = System.Drawing.Color.FromArgb(255, 0, 255)
+        Me.PowerButtonAnterior.DownBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButtonAnterior.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonAnterior.DownGradient = True
+        Me.PowerButtonAnterior.DownGradientColor1 = System.Drawing.Color.FromArgb(247, 218, 124)
+        Me.PowerButtonAnterior.DownGradientColor2 = System.Drawing.Color.FromArgb(232, 127, 8)
+        Me.PowerButtonAnterior.DownGradientStyleVariant = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant)
+        Me.PowerButtonAnterior.FlatStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle)
+        Me.PowerButtonAnterior.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButtonAnterior.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButtonAnterior.Gradient = True
+        Me.PowerButtonAnterior.GradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButtonAnterior.GradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButtonAnterior.Image = CType(resources.GetObject("PowerButtonAnterior.Image"), System.Drawing.Image)
+        Me.PowerButtonAnterior.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonAnterior.ImageEffectWhenMouseDown = CType(3, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButtonAnterior.ImageEffectWhenMouseOver = CType(2, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButtonAnterior.ImageMargins = "5;4;5;5"
+        Me.PowerButtonAnterior.ImageTransparentColor = System.Drawing.Color.FromArgb(255, 0, 255)
+        Me.PowerButtonAnterior.Location = New System.Drawing.Point(120, 0)
+        Me.PowerButtonAnterior.MenuButtonStyle = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle)
+        Me.PowerButtonAnterior.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonAnterior.MenuItems.AddRange(New Pelvatra.PowerTouch.PowerButtonMenuItem() {Me.PowerButtonMenuItem4})
+        Me.PowerButtonAnterior.MenuSidebar = True
+        Me.PowerButtonAnterior.MouseInBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButtonAnterior.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButtonAnterior.MouseInGradient = True
+        Me.PowerButtonAnterior.MouseInGradientColor1 = System.Drawing.Color.FromArgb(255, 255, 220)
+        Me.PowerButtonAnterior.MouseInGradientColor2 = System.Drawing.Color.FromArgb(247, 192, 91)
+        Me.PowerButtonAnterior.Name = "PowerButtonAnterior"
+        Me.PowerButtonAnterior.ShowDefaultBorder = False
+        Me.PowerButtonAnterior.Size = New System.Drawing.Size(84, 32)
+        Me.PowerButtonAnterior.TabIndex = 8
+        Me.PowerButtonAnterior.TabStop = False
+        Me.PowerButtonAnterior.Text = "&Anterior"
+        Me.PowerButtonAnterior.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.PowerButtonAnterior.TextMargins = "0;0;8;0"
+        Me.PowerButtonAnterior.XPColorScheme = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme)
+        '
+        'PowerButtonMenuItem4
+        '
+        Me.PowerButtonMenuItem4.Index = 0
+        Me.PowerButtonMenuItem4.Shortcut = System.Windows.Forms.Shortcut.F4
+        Me.PowerButtonMenuItem4.SidebarImage = CType(resources.GetObject("PowerButtonMenuItem4.SidebarImage"), System.Drawing.Image)
+        Me.PowerButtonMenuItem4.Text = "Fechar Conta"
+        '
+        'txtOperador
+        '
+        Me.txtOperador.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtOperador.ForeColor = System.Drawing.Color.Navy
+        Me.txtOperador.Location = New System.Drawing.Point(376, 32)
+        Me.txtOperador.Name = "txtOperador"
+        Me.txtOperador.Size = New System.Drawing.Size(168, 12)
+        Me.txtOperador.TabIndex = 215
+        Me.txtOperador.Text = "FULANO DE TAL"
+        Me.txtOperador.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblOperador
+        '
+        Me.lblOperador.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblOperador.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblOperador.Location = New System.Drawing.Point(320, 32)
+        Me.lblOperador.Name = "lblOperador"
+        Me.lblOperador.Size = New System.Drawing.Size(104, 12)
+        Me.lblOperador.TabIndex = 213
+        Me.lblOperador.Text = "Operador:"
+        Me.lblOperador.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'txtCodigo
+        '
+        Me.txtCodigo.AutoCompletar = CType(0, Controles.TextoNumerico.SimNao)
+        Me.txtCodigo.BackColor = System.Drawing.Color.White
+        Me.txtCodigo.CorDeFundo = CType(3, Controles.TextoNumerico.TipoCorDeFundo)
+        Me.txtCodigo.EnterTab = CType(0, Controles.TextoNumerico.SimNao)
+        Me.txtCodigo.Foco = CType(0, Controles.TextoNumerico.TipoGotFocus)
+        Me.txtCodigo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCodigo.ForeColor = System.Drawing.Color.Navy
+        Me.txtCodigo.Formatacao = Controles.TextoNumerico.TipoFormatacao.Padrao
+        Me.txtCodigo.FormatacaoTexto = CType(0, Controles.TextoNumerico.TipoFonteEscolhida)
+        Me.txtCodigo.Location = New System.Drawing.Point(16, 40)
+        Me.txtCodigo.MaxLength = 3
+        Me.txtCodigo.Name = "txtCodigo"
+        Me.txtCodigo.ReadOnly = True
+        Me.txtCodigo.Size = New System.Drawing.Size(64, 20)
+        Me.txtCodigo.TabIndex = 0
+        Me.txtCodigo.Tag = "OBRIGATORIO"
+        Me.txtCodigo.Text = "000"
+        '
+        'lblCodigo
+        '
+        Me.lblCodigo.BackColor = System.Drawing.Color.Transparent
+        Me.lblCodigo.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblCodigo.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblCodigo.Location = New System.Drawing.Point(16, 24)
+        Me.lblCodigo.Name = "lblCodigo"
+        Me.lblCodigo.Size = New System.Drawing.Size(48, 12)
+        Me.lblCodigo.TabIndex = 156
+        Me.lblCodigo.Text = "Código"
+        Me.lblCodigo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'panelDataGrid
+        '
+        Me.panelDataGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.panelDataGrid.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.panelDataGrid.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.panelDataGrid.Controls.Add(Me.GroupBox2)
+        Me.panelDataGrid.Controls.Add(Me.GroupBox1)
+        Me.panelDataGrid.Controls.Add(Me.GridControl2)
+        Me.panelDataGrid.Location = New System.Drawing.Point(10, 41)
+        Me.panelDataGrid.Name = "panelDataGrid"
+        Me.panelDataGrid.Size = New System.Drawing.Size(590, 450)
+        Me.panelDataGrid.TabIndex = 0
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox2.Controls.Add(Me.btRestaurar)
+        Me.GroupBox2.Controls.Add(Me.cBoxPesquisa)
+        Me.GroupBox2.Controls.Add(Me.btFiltrar)
+        Me.GroupBox2.Controls.Add(Me.txtBuscaRapida)
+        Me.GroupBox2.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.GroupBox2.Location = New System.Drawing.Point(9, 154)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(568, 50)
+        Me.GroupBox2.TabIndex = 1
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = " Busca"
+        '
+        'btRestaurar
+        '
+        Me.btRestaurar.BackColor = System.Drawing.Color.Transparent
+        Me.btRestaurar.Image = Nothing
+        Me.btRestaurar.Location = New System.Drawing.Point(504, 18)
+        Me.btRestaurar.Name = "btRestaurar"
+        Me.btRestaurar.Size = New System.Drawing.Size(48, 22)
+        Me.btRestaurar.TabIndex = 3
+        Me.btRestaurar.Text = "Todos"
+        Me.btRestaurar.Visible = False
+        '
+        'cBoxPesquisa
+        '
+        Me.cBoxPesquisa.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cBoxPesquisa.ForeColor = System.Drawing.Color.Navy
+        Me.cBoxPesquisa.Items.AddRange(New Object() {"Código CST", "Nome CST"})
+        Me.cBoxPesquisa.Location = New System.Drawing.Point(264, 19)
+        Me.cBoxPesquisa.Name = "cBoxPesquisa"
+        Me.cBoxPesquisa.Size = New System.Drawing.Size(160, 21)
+        Me.cBoxPesquisa.TabIndex = 1
+        '
+        'btFiltrar
+        '
+        Me.btFiltrar.BackColor = System.Drawing.Color.Transparent
+        Me.btFiltrar.Image = Nothing
+        Me.btFiltrar.Location = New System.Drawing.Point(448, 18)
+        Me.btFiltrar.Name = "btFiltrar"
+        Me.btFiltrar.Size = New System.Drawing.Size(48, 22)
+        Me.btFiltrar.TabIndex = 2
+        Me.btFiltrar.Text = "Filtrar"
+        '
+        'txtBuscaRapida
+        '
+        Me.txtBuscaRapida.AutoCompletar = CType(0, Controles.TextoNumerico.SimNao)
+        Me.txtBuscaRapida.CorDeFundo = CType(3, Controles.TextoNumerico.TipoCorDeFundo)
+        Me.txtBuscaRapida.EnterTab = CType(1, Controles.TextoNumerico.SimNao)
+        Me.txtBuscaRapida.Foco = CType(1, Controles.TextoNumerico.TipoGotFocus)
+        Me.txtBuscaRapida.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtBuscaRapida.ForeColor = System.Drawing.Color.Navy
+        Me.txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.Padrao
+        Me.txtBuscaRapida.FormatacaoTexto = CType(0, Controles.TextoNumerico.TipoFonteEscolhida)
+        Me.txtBuscaRapida.Location = New System.Drawing.Point(16, 19)
+        Me.txtBuscaRapida.MaxLength = 100
+        Me.txtBuscaRapida.Name = "txtBuscaRapida"
+        Me.txtBuscaRapida.Size = New System.Drawing.Size(224, 21)
+        Me.txtBuscaRapida.TabIndex = 0
+        Me.txtBuscaRapida.Text = ""
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox1.Controls.Add(Me.txtNome)
+        Me.GroupBox1.Controls.Add(Me.txtOperador)
+        Me.GroupBox1.Controls.Add(Me.lblOperador)
+        Me.GroupBox1.Controls.Add(Me.txtCodigo)
+        Me.GroupBox1.Controls.Add(Me.lblCodigo)
+        Me.GroupBox1.Controls.Add(Me.lblNome)
+        Me.GroupBox1.Controls.Add(Me.txtDataAtualizacao)
+        Me.GroupBox1.Controls.Add(Me.lblDataAtualizacao)
+        Me.GroupBox1.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.GroupBox1.Location = New System.Drawing.Point(10, 8)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(568, 140)
+        Me.GroupBox1.TabIndex = 0
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = " Cadastro"
+        '
+        'txtNome
+        '
+        Me.txtNome.AutoCompletar = CType(0, Controles.TextoNumerico.SimNao)
+        Me.txtNome.BackColor = System.Drawing.Color.White
+        Me.txtNome.CorDeFundo = CType(3, Controles.TextoNumerico.TipoCorDeFundo)
+        Me.txtNome.EnterTab = CType(0, Controles.TextoNumerico.SimNao)
+        Me.txtNome.Foco = CType(0, Controles.TextoNumerico.TipoGotFocus)
+        Me.txtNome.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtNome.ForeColor = System.Drawing.Color.Navy
+        Me.txtNome.Formatacao = Controles.TextoNumerico.TipoFormatacao.Padrao
+        Me.txtNome.FormatacaoTexto = CType(0, Controles.TextoNumerico.TipoFonteEscolhida)
+        Me.txtNome.Location = New System.Drawing.Point(16, 88)
+        Me.txtNome.MaxLength = 200
+        Me.txtNome.Multiline = True
+        Me.txtNome.Name = "txtNome"
+        Me.txtNome.Size = New System.Drawing.Size(536, 40)
+        Me.txtNome.TabIndex = 1
+        Me.txtNome.Tag = "OBRIGATORIO"
+        Me.txtNome.Text = "NAO SEI O QUE ESCREVER AQUI"
+        '
+        'lblNome
+        '
+        Me.lblNome.BackColor = System.Drawing.Color.Transparent
+        Me.lblNome.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblNome.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblNome.Location = New System.Drawing.Point(16, 72)
+        Me.lblNome.Name = "lblNome"
+        Me.lblNome.Size = New System.Drawing.Size(56, 12)
+        Me.lblNome.TabIndex = 225
+        Me.lblNome.Text = "Nome"
+        Me.lblNome.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'txtDataAtualizacao
+        '
+        Me.txtDataAtualizacao.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataAtualizacao.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataAtualizacao.Location = New System.Drawing.Point(224, 32)
+        Me.txtDataAtualizacao.Name = "txtDataAtualizacao"
+        Me.txtDataAtualizacao.Size = New System.Drawing.Size(80, 12)
+        Me.txtDataAtualizacao.TabIndex = 223
+        Me.txtDataAtualizacao.Text = "10/06/2005"
+        Me.txtDataAtualizacao.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDataAtualizacao
+        '
+        Me.lblDataAtualizacao.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDataAtualizacao.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblDataAtualizacao.Location = New System.Drawing.Point(128, 32)
+        Me.lblDataAtualizacao.Name = "lblDataAtualizacao"
+        Me.lblDataAtualizacao.Size = New System.Drawing.Size(104, 12)
+        Me.lblDataAtualizacao.TabIndex = 222
+        Me.lblDataAtualizacao.Text = "Data Atualização:"
+        Me.lblDataAtualizacao.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'GridControl2
+        '
+        Me.GridControl2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        '
+        'GridControl2.EmbeddedNavigator
+        '
+        Me.GridControl2.EmbeddedNavigator.Name = ""
+        Me.GridControl2.Location = New System.Drawing.Point(10, 213)
+        Me.GridControl2.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControl2.MainView = Me.GridView2
+        Me.GridControl2.Name = "GridControl2"
+        Me.GridControl2.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageComboBox1})
+        Me.GridControl2.Size = New System.Drawing.Size(568, 226)
+        Me.GridControl2.TabIndex = 2
+        Me.GridControl2.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView2, Me.GridView3})
+        '
+        'GridView2
+        '
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(247, 251, 255)
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(154, 190, 243)
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(247, 251, 255)
+        Me.GridView2.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView2.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(231, 242, 254)
+        Me.GridView2.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(62, 109, 185)
+        Me.GridView2.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(59, 97, 156)
+        Me.GridView2.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView2.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(49, 106, 197)
+        Me.GridView2.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(62, 109, 185)
+        Me.GridView2.Appearance.GroupPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(193, 216, 247)
+        Me.GridView2.Appearance.GroupRow.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupRow.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView2.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(132, 171, 228)
+        Me.GridView2.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(221, 236, 254)
+        Me.GridView2.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(106, 153, 228)
+        Me.GridView2.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(208, 224, 251)
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(99, 127, 196)
+        Me.GridView2.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(249, 252, 255)
+        Me.GridView2.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(88, 129, 185)
+        Me.GridView2.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView2.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView2.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.Row.Options.UseBackColor = True
+        Me.GridView2.Appearance.Row.Options.UseForeColor = True
+        Me.GridView2.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(69, 126, 217)
+        Me.GridView2.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(99, 127, 196)
+        Me.GridView2.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView2.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.Col_CFOP, Me.Col_Nome})
+        Me.GridView2.CustomizationFormBounds = New System.Drawing.Rectangle(806, 491, 208, 154)
+        Me.GridView2.GridControl = Me.GridControl2
+        Me.GridView2.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.Hidden
+        Me.GridView2.GroupPanelText = "Clique no cabeçalho da coluna, arraste e solte aqui pra agrupar."
+        Me.GridView2.GroupRowHeight = 0
+        Me.GridView2.Name = "GridView2"
+        Me.GridView2.OptionsBehavior.AllowIncrementalSearch = True
+        Me.GridView2.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView2.OptionsNavigation.UseTabKey = False
+        Me.GridView2.OptionsPrint.PrintDetails = True
+        Me.GridView2.OptionsPrint.PrintFilterInfo = True
+        Me.GridView2.OptionsPrint.PrintPreview = True
+        Me.GridView2.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView2.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView2.OptionsView.ShowFooter = True
+        Me.GridView2.OptionsView.ShowGroupPanel = False
+        Me.GridView2.OptionsView.ShowHorzLines = False
+        Me.GridView2.OptionsView.ShowIndicator = False
+        Me.GridView2.PaintStyleName = "MixedXP"
+        Me.GridView2.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.Col_CFOP, DevExpress.Data.ColumnSortOrder.Ascending)})
+        '
+        'Col_CFOP
+        '
+        Me.Col_CFOP.AppearanceCell.Options.UseTextOptions = True
+        Me.Col_CFOP.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_CFOP.AppearanceHeader.Options.UseTextOptions = True
+        Me.Col_CFOP.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_CFOP.Caption = "Código"
+        Me.Col_CFOP.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.Col_CFOP.FieldName = "Código CST"
+        Me.Col_CFOP.Name = "Col_CFOP"
+        Me.Col_CFOP.OptionsColumn.AllowEdit = False
+        Me.Col_CFOP.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[False]
+        Me.Col_CFOP.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Col_CFOP.OptionsColumn.ReadOnly = True
+        Me.Col_CFOP.OptionsFilter.AllowAutoFilter = False
+        Me.Col_CFOP.OptionsFilter.AllowFilter = False
+        Me.Col_CFOP.Visible = True
+        Me.Col_CFOP.VisibleIndex = 0
+        Me.Col_CFOP.Width = 80
+        '
+        'Col_Nome
+        '
+        Me.Col_Nome.Caption = "Nome"
+        Me.Col_Nome.FieldName = "Nome CST"
+        Me.Col_Nome.Name = "Col_Nome"
+        Me.Col_Nome.OptionsColumn.AllowEdit = False
+        Me.Col_Nome.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Col_Nome.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Col_Nome.OptionsColumn.ReadOnly = True
+        Me.Col_Nome.OptionsFilter.AllowAutoFilter = False
+        Me.Col_Nome.OptionsFilter.AllowFilter = False
+        Me.Col_Nome.Visible = True
+        Me.Col_Nome.VisibleIndex = 1
+        Me.Col_Nome.Width = 486
+        '
+        'RepositoryItemImageComboBox1
+        '
+        Me.RepositoryItemImageComboBox1.AutoHeight = False
+        Me.RepositoryItemImageComboBox1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageComboBox1.Items.AddRange(New Object() {New DevExpress.XtraEditors.Controls.ImageComboBoxItem("", True, 1)})
+        Me.RepositoryItemImageComboBox1.Name = "RepositoryItemImageComboBox1"
+        '
+        'GridView3
+        '
+        Me.GridView3.GridControl = Me.GridControl2
+        Me.GridView3.Name = "GridView3"
+        '
+        'PowerButtonOperador
+        '
+        Me.PowerButtonOperador.Active = False
+        Me.PowerButtonOperador.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PowerButtonOperador.AppearanceStyle = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle)
+        Me.PowerButtonOperador.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButtonOperador.BorderColor = System.Drawing.Color.FromArgb(0, 0, 0)
+        Me.PowerButtonOperador.BorderStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle)
+        Me.PowerButtonOperador.ClickSound = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound)
+        Me.PowerButtonOperador.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButtonOperador.DisabledGradient = True
+        Me.PowerButtonOperador.DisabledGradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButtonOperador.DisabledGradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButtonOperador.DisabledImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonOperador.DisabledImageTransparentColor = System.Drawing.Color.FromArgb(255, 0, 255)
+        Me.PowerButtonOperador.DownBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButtonOperador.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonOperador.DownGradient = True
+        Me.PowerButtonOperador.DownGradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButtonOperador.DownGradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButtonOperador.DownGradientStyleVariant = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant)
+        Me.PowerButtonOperador.FlatStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle)
+        Me.PowerButtonOperador.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButtonOperador.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButtonOperador.Gradient = True
+        Me.PowerButtonOperador.GradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButtonOperador.GradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButtonOperador.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonOperador.ImageEffectWhenMouseDown = CType(3, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButtonOperador.ImageEffectWhenMouseOver = CType(2, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButtonOperador.ImageIndex = 0
+        Me.PowerButtonOperador.ImageMargins = "5;4;5;5"
+        Me.PowerButtonOperador.ImageTransparentColor = System.Drawing.Color.FromArgb(255, 0, 255)
+        Me.PowerButtonOperador.Location = New System.Drawing.Point(0, 501)
+        Me.PowerButtonOperador.MenuButtonStyle = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle)
+        Me.PowerButtonOperador.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonOperador.MenuItems.AddRange(New Pelvatra.PowerTouch.PowerButtonMenuItem() {Me.PowerButtonMenuItem11, Me.PowerButtonMenuItem12, Me.PowerButtonMenuItem13})
+        Me.PowerButtonOperador.MenuSidebar = True
+        Me.PowerButtonOperador.MouseInBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButtonOperador.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButtonOperador.MouseInGradient = True
+        Me.PowerButtonOperador.MouseInGradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButtonOperador.MouseInGradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButtonOperador.MouseInSound = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound)
+        Me.PowerButtonOperador.Name = "PowerButtonOperador"
+        Me.PowerButtonOperador.ShowDefaultBorder = False
+        Me.PowerButtonOperador.Size = New System.Drawing.Size(616, 17)
+        Me.PowerButtonOperador.TabIndex = 13
+        Me.PowerButtonOperador.TabStop = False
+        Me.PowerButtonOperador.Text = "F3 - Inserir   |   F4 - Cancelar   |   F5 - Gravar   |   F6 - Excluir   |   F7 - Foco Busca   "
+        Me.PowerButtonOperador.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonOperador.TextMargins = "2;0;0;0"
+        Me.PowerButtonOperador.XPColorScheme = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme)
+        '
+        'PowerButtonMenuItem11
+        '
+        Me.PowerButtonMenuItem11.Index = 0
+        Me.PowerButtonMenuItem11.Shortcut = System.Windows.Forms.Shortcut.F2
+        Me.PowerButtonMenuItem11.SidebarImage = CType(resources.GetObject("PowerButtonMenuItem11.SidebarImage"), System.Drawing.Image)
+        Me.PowerButtonMenuItem11.Text = "&Clientes"
+        '
+        'PowerButtonMenuItem12
+        '
+        Me.PowerButtonMenuItem12.Index = 1
+        Me.PowerButtonMenuItem12.Text = "Contas à &Pagar"
+        '
+        'PowerButtonMenuItem13
+        '
+        Me.PowerButtonMenuItem13.Index = 2
+        Me.PowerButtonMenuItem13.Text = "&Produtos"
+        '
+        'PowerButtonOperacoes
+        '
+        Me.PowerButtonOperacoes.AppearanceStyle = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle)
+        Me.PowerButtonOperacoes.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButtonOperacoes.BorderColor = System.Drawing.Color.FromArgb(0, 0, 0)
+        Me.PowerButtonOperacoes.BorderStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle)
+        Me.PowerButtonOperacoes.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButtonOperacoes.DisabledGradient = True
+        Me.PowerButtonOperacoes.DisabledGradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButtonOperacoes.DisabledGradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButtonOperacoes.DisabledImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonOperacoes.DisabledImageTransparentColor = System.Drawing.Color.FromArgb(255, 0, 255)
+        Me.PowerButtonOperacoes.DownBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButtonOperacoes.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonOperacoes.DownGradient = True
+        Me.PowerButtonOperacoes.DownGradientColor1 = System.Drawing.Color.FromArgb(247, 218, 124)
+        Me.PowerButtonOperacoes.DownGradientColor2 = System.Drawing.Color.FromArgb(232, 127, 8)
+        Me.PowerButtonOperacoes.DownGradientStyleVariant = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant)
+        Me.PowerButtonOperacoes.FlatStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle)
+        Me.PowerButtonOperacoes.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButtonOperacoes.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButtonOperacoes.Gradient = True
+        Me.PowerButtonOperacoes.GradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButtonOperacoes.GradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButtonOperacoes.Image = CType(resources.GetObject("PowerButtonOperacoes.Image"), System.Drawing.Image)
+        Me.PowerButtonOperacoes.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonOperacoes.ImageEffectWhenMouseDown = CType(3, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButtonOperacoes.ImageEffectWhenMouseOver = CType(2, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButtonOperacoes.ImageMargins = "5;2;5;5"
+        Me.PowerButtonOperacoes.ImageTransparentColor = System.Drawing.Color.FromArgb(255, 0, 255)
+        Me.PowerButtonOperacoes.Location = New System.Drawing.Point(0, 0)
+        Me.PowerButtonOperacoes.Menu = True
+        Me.PowerButtonOperacoes.MenuButtonStyle = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle)
+        Me.PowerButtonOperacoes.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonOperacoes.MenuForeColor = System.Drawing.Color.Navy
+        Me.PowerButtonOperacoes.MenuItems.AddRange(New Pelvatra.PowerTouch.PowerButtonMenuItem() {Me.PbMenuNovo, Me.PbMenuCancelar, Me.PbMenuGravar, Me.PbMenuExcluir, Me.PbMenuFocoPesquisa})
+        Me.PowerButtonOperacoes.MenuSelectionForeColor = System.Drawing.Color.Black
+        Me.PowerButtonOperacoes.MenuSidebar = True
+        Me.PowerButtonOperacoes.MouseInBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButtonOperacoes.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButtonOperacoes.MouseInGradient = True
+        Me.PowerButtonOperacoes.MouseInGradientColor1 = System.Drawing.Color.FromArgb(255, 255, 220)
+        Me.PowerButtonOperacoes.MouseInGradientColor2 = System.Drawing.Color.FromArgb(247, 192, 91)
+        Me.PowerButtonOperacoes.Name = "PowerButtonOperacoes"
+        Me.PowerButtonOperacoes.ShowDefaultBorder = False
+        Me.PowerButtonOperacoes.Size = New System.Drawing.Size(120, 32)
+        Me.PowerButtonOperacoes.TabIndex = 73
+        Me.PowerButtonOperacoes.TabStop = False
+        Me.PowerButtonOperacoes.Text = "&Operações"
+        Me.PowerButtonOperacoes.TextMargins = "0;0;-18;0"
+        Me.PowerButtonOperacoes.XPColorScheme = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme)
+        '
+        'PbMenuNovo
+        '
+        Me.PbMenuNovo.Index = 0
+        Me.PbMenuNovo.Shortcut = System.Windows.Forms.Shortcut.F3
+        Me.PbMenuNovo.Text = "Inserir Nova Ficha"
+        '
+        'PbMenuCancelar
+        '
+        Me.PbMenuCancelar.Enabled = False
+        Me.PbMenuCancelar.Index = 1
+        Me.PbMenuCancelar.Text = "Cancelar Operação"
+        '
+        'PbMenuGravar
+        '
+        Me.PbMenuGravar.Index = 2
+        Me.PbMenuGravar.Shortcut = System.Windows.Forms.Shortcut.F5
+        Me.PbMenuGravar.Text = "Gravar Dados na Ficha"
+        '
+        'PbMenuExcluir
+        '
+        Me.PbMenuExcluir.Index = 3
+        Me.PbMenuExcluir.Shortcut = System.Windows.Forms.Shortcut.F6
+        Me.PbMenuExcluir.Text = "Elimina Ficha"
+        '
+        'PbMenuFocoPesquisa
+        '
+        Me.PbMenuFocoPesquisa.Index = 4
+        Me.PbMenuFocoPesquisa.Shortcut = System.Windows.Forms.Shortcut.F7
+        Me.PbMenuFocoPesquisa.Text = "Foco Busca"
+        '
+        'PowerButton1
+        '
+        Me.PowerButton1.Active = False
+        Me.PowerButton1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PowerButton1.AppearanceStyle = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle)
+        Me.PowerButton1.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButton1.BorderColor = System.Drawing.Color.FromArgb(0, 0, 0)
+        Me.PowerButton1.BorderStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle)
+        Me.PowerButton1.ClickSound = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound)
+        Me.PowerButton1.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButton1.DisabledGradient = True
+        Me.PowerButton1.DisabledGradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButton1.DisabledGradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButton1.DownBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButton1.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton1.DownGradient = True
+        Me.PowerButton1.DownGradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButton1.DownGradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButton1.DownGradientStyleVariant = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant)
+        Me.PowerButton1.FlatStyle = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle)
+        Me.PowerButton1.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButton1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.PowerButton1.Gradient = True
+        Me.PowerButton1.GradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButton1.GradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButton1.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton1.ImageEffectWhenMouseDown = CType(3, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButton1.ImageEffectWhenMouseOver = CType(2, Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect)
+        Me.PowerButton1.ImageMargins = "3;0;0;0"
+        Me.PowerButton1.ImageTransparentColor = System.Drawing.Color.FromArgb(255, 0, 255)
+        Me.PowerButton1.Location = New System.Drawing.Point(292, 0)
+        Me.PowerButton1.MenuButtonStyle = CType(1, Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle)
+        Me.PowerButton1.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton1.MouseInBorderColor = System.Drawing.Color.FromArgb(0, 0, 128)
+        Me.PowerButton1.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButton1.MouseInGradient = True
+        Me.PowerButton1.MouseInGradientColor1 = System.Drawing.Color.FromArgb(203, 225, 252)
+        Me.PowerButton1.MouseInGradientColor2 = System.Drawing.Color.FromArgb(125, 165, 224)
+        Me.PowerButton1.Name = "PowerButton1"
+        Me.PowerButton1.ShowDefaultBorder = False
+        Me.PowerButton1.ShowMenuButtonTriangle = False
+        Me.PowerButton1.Size = New System.Drawing.Size(252, 32)
+        Me.PowerButton1.TabIndex = 74
+        Me.PowerButton1.TabStop = False
+        Me.PowerButton1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton1.TextMargins = "0;0;0;0"
+        Me.PowerButton1.XPColorScheme = CType(0, Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme)
+        '
+        'FRM_Cadastro_CST
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(166, 198, 239)
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(610, 518)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.PowerButtonOperacoes)
+        Me.Controls.Add(Me.PowerButtonOperador)
+        Me.Controls.Add(Me.panelDataGrid)
+        Me.Controls.Add(Me.PowerButtonProximo)
+        Me.Controls.Add(Me.PowerButtonFim)
+        Me.Controls.Add(Me.PowerButtonAnterior)
+        Me.Controls.Add(Me.PowerButton7)
+        Me.Controls.Add(Me.PowerButton1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FRM_Cadastro_CST"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = ":: Cadastro de CST ::"
+        Me.panelDataGrid.ResumeLayout(False)
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageComboBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

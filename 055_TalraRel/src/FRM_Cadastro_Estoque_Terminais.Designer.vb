@@ -1,0 +1,993 @@
+Partial Class FRM_Cadastro_Estoque_Terminais
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Inscrições necessárias a Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: O procedimento a seguir é imprescindível ao Windows Form Designer
+    'Pode ser modificado utilizando o Windows Form Designer.  
+    'Não o modifique utilizando o editor de códigos.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(FRM_Cadastro_Estoque_Terminais))
+        Me.PowerButton7 = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButtonProximo = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButtonMenuItem5 = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PowerButtonFim = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButtonAnterior = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButtonMenuItem4 = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.GridControl2 = New DevExpress.XtraGrid.GridControl
+        Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.Col_Contador = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.Col_Terminal = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.Col_Local_Producao = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.Col_Estoque = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.Col_Operador = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.RepositoryItemImageComboBox1 = New DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+        Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.btRestaurar = New Stimulsoft.Controls.StiButton
+        Me.cBoxPesquisa = New Stimulsoft.Controls.StiComboBox
+        Me.txtBuscaRapida = New Controles.TextoNumerico
+        Me.btFiltrar = New Stimulsoft.Controls.StiButton
+        Me.PowerButton4 = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButtonMenuItem11 = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PowerButtonMenuItem12 = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PowerButtonMenuItem13 = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.panelDadosProduto = New System.Windows.Forms.Panel
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.txtContador = New Controles.TextoNumerico
+        Me.cbEstoque = New Stimulsoft.Controls.StiComboBox
+        Me.lblEstoque = New System.Windows.Forms.Label
+        Me.cbPontoProducao = New Stimulsoft.Controls.StiComboBox
+        Me.lblPontoProducao = New System.Windows.Forms.Label
+        Me.txtTerminal = New Controles.TextoNumerico
+        Me.lblTerminal = New System.Windows.Forms.Label
+        Me.txtDataAtualizacao = New System.Windows.Forms.Label
+        Me.lblDataAtualizacao = New System.Windows.Forms.Label
+        Me.txtOperador = New System.Windows.Forms.Label
+        Me.lblOperador = New System.Windows.Forms.Label
+        Me.PowerButtonOperacoes = New Pelvatra.PowerTouch.PowerButton
+        Me.PbMenuNovo = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PbMenuCancelar = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PbMenuGravar = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PbMenuExcluir = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PbMenuFocoPesquisa = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageComboBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.panelDadosProduto.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'PowerButton7
+        '
+        Me.PowerButton7.Active = False
+        Me.PowerButton7.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PowerButton7.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdStyleXP
+        Me.PowerButton7.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButton7.BorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PowerButton7.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdNone
+        Me.PowerButton7.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdSilent
+        Me.PowerButton7.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButton7.DisabledGradient = True
+        Me.PowerButton7.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton7.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton7.DownBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButton7.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton7.DownGradient = True
+        Me.PowerButton7.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton7.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton7.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdVariant2
+        Me.PowerButton7.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdNoFlat
+        Me.PowerButton7.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButton7.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.PowerButton7.Gradient = True
+        Me.PowerButton7.GradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton7.GradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton7.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton7.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdNoChange
+        Me.PowerButton7.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdLight
+        Me.PowerButton7.ImageMargins = "3;0;0;0"
+        Me.PowerButton7.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButton7.Location = New System.Drawing.Point(292, 0)
+        Me.PowerButton7.MenuButtonStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle.asdRight
+        Me.PowerButton7.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton7.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButton7.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButton7.MouseInGradient = True
+        Me.PowerButton7.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton7.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton7.Name = "PowerButton7"
+        Me.PowerButton7.ShowDefaultBorder = False
+        Me.PowerButton7.ShowMenuButtonTriangle = False
+        Me.PowerButton7.Size = New System.Drawing.Size(244, 32)
+        Me.PowerButton7.TabIndex = 14
+        Me.PowerButton7.TabStop = False
+        Me.PowerButton7.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton7.TextMargins = "0;0;0;0"
+        Me.PowerButton7.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdNoScheme
+        '
+        'PowerButtonProximo
+        '
+        Me.PowerButtonProximo.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdStyleXP
+        Me.PowerButtonProximo.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButtonProximo.BorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PowerButtonProximo.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdNone
+        Me.PowerButtonProximo.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButtonProximo.DisabledGradient = True
+        Me.PowerButtonProximo.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButtonProximo.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButtonProximo.DisabledImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonProximo.DisabledImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButtonProximo.DownBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButtonProximo.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonProximo.DownGradient = True
+        Me.PowerButtonProximo.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(218, Byte), Integer), CType(CType(124, Byte), Integer))
+        Me.PowerButtonProximo.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(8, Byte), Integer))
+        Me.PowerButtonProximo.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdVariant2
+        Me.PowerButtonProximo.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdNoFlat
+        Me.PowerButtonProximo.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButtonProximo.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButtonProximo.Gradient = True
+        Me.PowerButtonProximo.GradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButtonProximo.GradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButtonProximo.Image = CType(resources.GetObject("PowerButtonProximo.Image"), System.Drawing.Image)
+        Me.PowerButtonProximo.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonProximo.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdNoChange
+        Me.PowerButtonProximo.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdLight
+        Me.PowerButtonProximo.ImageMargins = "7;4;5;5"
+        Me.PowerButtonProximo.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButtonProximo.Location = New System.Drawing.Point(204, 0)
+        Me.PowerButtonProximo.MenuButtonStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle.asdRight
+        Me.PowerButtonProximo.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonProximo.MenuItems.AddRange(New Pelvatra.PowerTouch.PowerButtonMenuItem() {Me.PowerButtonMenuItem5})
+        Me.PowerButtonProximo.MenuSidebar = True
+        Me.PowerButtonProximo.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButtonProximo.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButtonProximo.MouseInGradient = True
+        Me.PowerButtonProximo.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.PowerButtonProximo.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.PowerButtonProximo.Name = "PowerButtonProximo"
+        Me.PowerButtonProximo.ShowDefaultBorder = False
+        Me.PowerButtonProximo.Size = New System.Drawing.Size(88, 32)
+        Me.PowerButtonProximo.TabIndex = 11
+        Me.PowerButtonProximo.TabStop = False
+        Me.PowerButtonProximo.Text = "&Próximo"
+        Me.PowerButtonProximo.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.PowerButtonProximo.TextMargins = "0;0;8;0"
+        Me.PowerButtonProximo.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdNoScheme
+        '
+        'PowerButtonMenuItem5
+        '
+        Me.PowerButtonMenuItem5.Index = 0
+        Me.PowerButtonMenuItem5.Shortcut = System.Windows.Forms.Shortcut.F4
+        Me.PowerButtonMenuItem5.SidebarImage = CType(resources.GetObject("PowerButtonMenuItem5.SidebarImage"), System.Drawing.Image)
+        Me.PowerButtonMenuItem5.Text = "Fechar Conta"
+        '
+        'PowerButtonFim
+        '
+        Me.PowerButtonFim.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PowerButtonFim.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdStyleXP
+        Me.PowerButtonFim.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButtonFim.BorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PowerButtonFim.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdNone
+        Me.PowerButtonFim.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdSilent
+        Me.PowerButtonFim.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButtonFim.DisabledGradient = True
+        Me.PowerButtonFim.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButtonFim.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButtonFim.DownBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButtonFim.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonFim.DownGradient = True
+        Me.PowerButtonFim.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(218, Byte), Integer), CType(CType(124, Byte), Integer))
+        Me.PowerButtonFim.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(8, Byte), Integer))
+        Me.PowerButtonFim.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdVariant2
+        Me.PowerButtonFim.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdNoFlat
+        Me.PowerButtonFim.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButtonFim.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButtonFim.Gradient = True
+        Me.PowerButtonFim.GradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButtonFim.GradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButtonFim.Image = CType(resources.GetObject("PowerButtonFim.Image"), System.Drawing.Image)
+        Me.PowerButtonFim.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonFim.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdNoChange
+        Me.PowerButtonFim.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdLight
+        Me.PowerButtonFim.ImageMargins = "3;0;0;0"
+        Me.PowerButtonFim.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButtonFim.Location = New System.Drawing.Point(536, 0)
+        Me.PowerButtonFim.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonFim.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButtonFim.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButtonFim.MouseInGradient = True
+        Me.PowerButtonFim.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.PowerButtonFim.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.PowerButtonFim.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdSilent
+        Me.PowerButtonFim.Name = "PowerButtonFim"
+        Me.PowerButtonFim.ShowDefaultBorder = False
+        Me.PowerButtonFim.ShowMenuButtonTriangle = False
+        Me.PowerButtonFim.Size = New System.Drawing.Size(66, 32)
+        Me.PowerButtonFim.TabIndex = 15
+        Me.PowerButtonFim.TabStop = False
+        Me.PowerButtonFim.Text = "&Fim"
+        Me.PowerButtonFim.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.PowerButtonFim.TextMargins = "0;0;10;0"
+        Me.PowerButtonFim.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdNoScheme
+        '
+        'PowerButtonAnterior
+        '
+        Me.PowerButtonAnterior.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdStyleXP
+        Me.PowerButtonAnterior.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButtonAnterior.BorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PowerButtonAnterior.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdNone
+        Me.PowerButtonAnterior.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButtonAnterior.DisabledGradient = True
+        Me.PowerButtonAnterior.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButtonAnterior.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButtonAnterior.DisabledImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonAnterior.DisabledImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButtonAnterior.DownBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButtonAnterior.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonAnterior.DownGradient = True
+        Me.PowerButtonAnterior.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(218, Byte), Integer), CType(CType(124, Byte), Integer))
+        Me.PowerButtonAnterior.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(8, Byte), Integer))
+        Me.PowerButtonAnterior.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdVariant2
+        Me.PowerButtonAnterior.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdNoFlat
+        Me.PowerButtonAnterior.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButtonAnterior.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButtonAnterior.Gradient = True
+        Me.PowerButtonAnterior.GradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButtonAnterior.GradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButtonAnterior.Image = CType(resources.GetObject("PowerButtonAnterior.Image"), System.Drawing.Image)
+        Me.PowerButtonAnterior.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonAnterior.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdNoChange
+        Me.PowerButtonAnterior.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdLight
+        Me.PowerButtonAnterior.ImageMargins = "5;4;5;5"
+        Me.PowerButtonAnterior.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButtonAnterior.Location = New System.Drawing.Point(120, 0)
+        Me.PowerButtonAnterior.MenuButtonStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle.asdRight
+        Me.PowerButtonAnterior.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonAnterior.MenuItems.AddRange(New Pelvatra.PowerTouch.PowerButtonMenuItem() {Me.PowerButtonMenuItem4})
+        Me.PowerButtonAnterior.MenuSidebar = True
+        Me.PowerButtonAnterior.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButtonAnterior.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButtonAnterior.MouseInGradient = True
+        Me.PowerButtonAnterior.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.PowerButtonAnterior.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.PowerButtonAnterior.Name = "PowerButtonAnterior"
+        Me.PowerButtonAnterior.ShowDefaultBorder = False
+        Me.PowerButtonAnterior.Size = New System.Drawing.Size(84, 32)
+        Me.PowerButtonAnterior.TabIndex = 10
+        Me.PowerButtonAnterior.TabStop = False
+        Me.PowerButtonAnterior.Text = "&Anterior"
+        Me.PowerButtonAnterior.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.PowerButtonAnterior.TextMargins = "0;0;8;0"
+        Me.PowerButtonAnterior.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdNoScheme
+        '
+        'PowerButtonMenuItem4
+        '
+        Me.PowerButtonMenuItem4.Index = 0
+        Me.PowerButtonMenuItem4.Shortcut = System.Windows.Forms.Shortcut.F4
+        Me.PowerButtonMenuItem4.SidebarImage = CType(resources.GetObject("PowerButtonMenuItem4.SidebarImage"), System.Drawing.Image)
+        Me.PowerButtonMenuItem4.Text = "Fechar Conta"
+        '
+        'GridControl2
+        '
+        Me.GridControl2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControl2.EmbeddedNavigator.Name = ""
+        Me.GridControl2.Location = New System.Drawing.Point(9, 208)
+        Me.GridControl2.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControl2.MainView = Me.GridView2
+        Me.GridControl2.Name = "GridControl2"
+        Me.GridControl2.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageComboBox1})
+        Me.GridControl2.Size = New System.Drawing.Size(562, 252)
+        Me.GridControl2.TabIndex = 2
+        Me.GridControl2.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView2, Me.GridView3})
+        '
+        'GridView2
+        '
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(154, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView2.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(59, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(156, Byte), Integer))
+        Me.GridView2.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView2.Appearance.FocusedCell.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView2.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView2.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.GroupPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupRow.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupRow.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView2.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView2.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(88, Byte), Integer), CType(CType(129, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView2.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView2.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.Row.Options.UseBackColor = True
+        Me.GridView2.Appearance.Row.Options.UseForeColor = True
+        Me.GridView2.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(69, Byte), Integer), CType(CType(126, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.GridView2.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView2.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView2.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.Col_Contador, Me.Col_Terminal, Me.Col_Local_Producao, Me.Col_Estoque, Me.Col_Operador})
+        Me.GridView2.CustomizationFormBounds = New System.Drawing.Rectangle(806, 491, 208, 154)
+        Me.GridView2.GridControl = Me.GridControl2
+        Me.GridView2.GroupCount = 1
+        Me.GridView2.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.Hidden
+        Me.GridView2.GroupPanelText = "Clique no cabeçalho da coluna, arraste e solte aqui pra agrupar."
+        Me.GridView2.GroupRowHeight = 0
+        Me.GridView2.Name = "GridView2"
+        Me.GridView2.OptionsBehavior.AllowIncrementalSearch = True
+        Me.GridView2.OptionsBehavior.AutoExpandAllGroups = True
+        Me.GridView2.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView2.OptionsNavigation.UseTabKey = False
+        Me.GridView2.OptionsPrint.PrintDetails = True
+        Me.GridView2.OptionsPrint.PrintFilterInfo = True
+        Me.GridView2.OptionsPrint.PrintPreview = True
+        Me.GridView2.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView2.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView2.OptionsView.ShowHorzLines = False
+        Me.GridView2.OptionsView.ShowIndicator = False
+        Me.GridView2.PaintStyleName = "MixedXP"
+        Me.GridView2.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.Col_Terminal, DevExpress.Data.ColumnSortOrder.Ascending)})
+        '
+        'Col_Contador
+        '
+        Me.Col_Contador.Caption = "Contador"
+        Me.Col_Contador.FieldName = "Contador"
+        Me.Col_Contador.Name = "Col_Contador"
+        '
+        'Col_Terminal
+        '
+        Me.Col_Terminal.AppearanceCell.Options.UseTextOptions = True
+        Me.Col_Terminal.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_Terminal.AppearanceHeader.Options.UseTextOptions = True
+        Me.Col_Terminal.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_Terminal.Caption = "Terminal"
+        Me.Col_Terminal.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.Col_Terminal.FieldName = "Terminal"
+        Me.Col_Terminal.Name = "Col_Terminal"
+        Me.Col_Terminal.OptionsColumn.AllowEdit = False
+        Me.Col_Terminal.OptionsColumn.AllowFocus = False
+        Me.Col_Terminal.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.True
+        Me.Col_Terminal.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.True
+        Me.Col_Terminal.OptionsColumn.ReadOnly = True
+        Me.Col_Terminal.SortMode = DevExpress.XtraGrid.ColumnSortMode.Value
+        Me.Col_Terminal.Visible = True
+        Me.Col_Terminal.VisibleIndex = 0
+        Me.Col_Terminal.Width = 91
+        '
+        'Col_Local_Producao
+        '
+        Me.Col_Local_Producao.AppearanceCell.Options.UseTextOptions = True
+        Me.Col_Local_Producao.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_Local_Producao.AppearanceHeader.Options.UseTextOptions = True
+        Me.Col_Local_Producao.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_Local_Producao.Caption = "Local Produção"
+        Me.Col_Local_Producao.FieldName = "Local Produção"
+        Me.Col_Local_Producao.Name = "Col_Local_Producao"
+        Me.Col_Local_Producao.OptionsColumn.AllowEdit = False
+        Me.Col_Local_Producao.OptionsColumn.AllowFocus = False
+        Me.Col_Local_Producao.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.True
+        Me.Col_Local_Producao.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.True
+        Me.Col_Local_Producao.OptionsColumn.ReadOnly = True
+        Me.Col_Local_Producao.Visible = True
+        Me.Col_Local_Producao.VisibleIndex = 0
+        Me.Col_Local_Producao.Width = 171
+        '
+        'Col_Estoque
+        '
+        Me.Col_Estoque.AppearanceCell.Options.UseTextOptions = True
+        Me.Col_Estoque.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_Estoque.AppearanceHeader.Options.UseTextOptions = True
+        Me.Col_Estoque.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.Col_Estoque.Caption = "Estoque"
+        Me.Col_Estoque.FieldName = "Nome Estoque"
+        Me.Col_Estoque.Name = "Col_Estoque"
+        Me.Col_Estoque.OptionsColumn.AllowEdit = False
+        Me.Col_Estoque.OptionsColumn.AllowFocus = False
+        Me.Col_Estoque.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.True
+        Me.Col_Estoque.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.True
+        Me.Col_Estoque.OptionsColumn.ReadOnly = True
+        Me.Col_Estoque.Visible = True
+        Me.Col_Estoque.VisibleIndex = 1
+        Me.Col_Estoque.Width = 146
+        '
+        'Col_Operador
+        '
+        Me.Col_Operador.Caption = "Operador"
+        Me.Col_Operador.FieldName = "Operador"
+        Me.Col_Operador.Name = "Col_Operador"
+        Me.Col_Operador.OptionsColumn.AllowEdit = False
+        Me.Col_Operador.OptionsColumn.AllowFocus = False
+        Me.Col_Operador.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.True
+        Me.Col_Operador.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.True
+        Me.Col_Operador.OptionsColumn.ReadOnly = True
+        Me.Col_Operador.Visible = True
+        Me.Col_Operador.VisibleIndex = 2
+        Me.Col_Operador.Width = 152
+        '
+        'RepositoryItemImageComboBox1
+        '
+        Me.RepositoryItemImageComboBox1.AutoHeight = False
+        Me.RepositoryItemImageComboBox1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageComboBox1.Items.AddRange(New Object() {New DevExpress.XtraEditors.Controls.ImageComboBoxItem("", True, 1)})
+        Me.RepositoryItemImageComboBox1.Name = "RepositoryItemImageComboBox1"
+        '
+        'GridView3
+        '
+        Me.GridView3.GridControl = Me.GridControl2
+        Me.GridView3.Name = "GridView3"
+        '
+        'btRestaurar
+        '
+        Me.btRestaurar.BackColor = System.Drawing.Color.Transparent
+        Me.btRestaurar.Image = Nothing
+        Me.btRestaurar.Location = New System.Drawing.Point(496, 16)
+        Me.btRestaurar.Name = "btRestaurar"
+        Me.btRestaurar.Size = New System.Drawing.Size(48, 22)
+        Me.btRestaurar.TabIndex = 3
+        Me.btRestaurar.Text = "Todos"
+        Me.btRestaurar.Visible = False
+        '
+        'cBoxPesquisa
+        '
+        Me.cBoxPesquisa.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cBoxPesquisa.ForeColor = System.Drawing.Color.Navy
+        Me.cBoxPesquisa.Items.AddRange(New Object() {"Terminal", "Ponto de Produção", "Nome Estoque"})
+        Me.cBoxPesquisa.Location = New System.Drawing.Point(240, 17)
+        Me.cBoxPesquisa.Name = "cBoxPesquisa"
+        Me.cBoxPesquisa.Size = New System.Drawing.Size(160, 21)
+        Me.cBoxPesquisa.TabIndex = 1
+        '
+        'txtBuscaRapida
+        '
+        Me.txtBuscaRapida.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtBuscaRapida.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Clara
+        Me.txtBuscaRapida.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtBuscaRapida.Foco = Controles.TextoNumerico.TipoGotFocus.Manter
+        Me.txtBuscaRapida.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtBuscaRapida.ForeColor = System.Drawing.Color.Navy
+        Me.txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.Normal
+        Me.txtBuscaRapida.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.None
+        Me.txtBuscaRapida.Location = New System.Drawing.Point(16, 17)
+        Me.txtBuscaRapida.MaxLength = 50
+        Me.txtBuscaRapida.Name = "txtBuscaRapida"
+        Me.txtBuscaRapida.Size = New System.Drawing.Size(184, 21)
+        Me.txtBuscaRapida.TabIndex = 0
+        Me.txtBuscaRapida.Text = ""
+        '
+        'btFiltrar
+        '
+        Me.btFiltrar.BackColor = System.Drawing.Color.Transparent
+        Me.btFiltrar.Image = Nothing
+        Me.btFiltrar.Location = New System.Drawing.Point(432, 16)
+        Me.btFiltrar.Name = "btFiltrar"
+        Me.btFiltrar.Size = New System.Drawing.Size(48, 22)
+        Me.btFiltrar.TabIndex = 2
+        Me.btFiltrar.Text = "Filtrar"
+        '
+        'PowerButton4
+        '
+        Me.PowerButton4.Active = False
+        Me.PowerButton4.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PowerButton4.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdStyleXP
+        Me.PowerButton4.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButton4.BorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PowerButton4.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdNone
+        Me.PowerButton4.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdSilent
+        Me.PowerButton4.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButton4.DisabledGradient = True
+        Me.PowerButton4.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton4.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton4.DisabledImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton4.DisabledImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButton4.DownBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButton4.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton4.DownGradient = True
+        Me.PowerButton4.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton4.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton4.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdVariant2
+        Me.PowerButton4.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdNoFlat
+        Me.PowerButton4.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButton4.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButton4.Gradient = True
+        Me.PowerButton4.GradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton4.GradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton4.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton4.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdNoChange
+        Me.PowerButton4.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdLight
+        Me.PowerButton4.ImageIndex = 0
+        Me.PowerButton4.ImageMargins = "5;4;5;5"
+        Me.PowerButton4.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButton4.Location = New System.Drawing.Point(0, 520)
+        Me.PowerButton4.MenuButtonStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle.asdRight
+        Me.PowerButton4.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton4.MenuItems.AddRange(New Pelvatra.PowerTouch.PowerButtonMenuItem() {Me.PowerButtonMenuItem11, Me.PowerButtonMenuItem12, Me.PowerButtonMenuItem13})
+        Me.PowerButton4.MenuSidebar = True
+        Me.PowerButton4.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButton4.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButton4.MouseInGradient = True
+        Me.PowerButton4.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton4.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton4.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdSilent
+        Me.PowerButton4.Name = "PowerButton4"
+        Me.PowerButton4.ShowDefaultBorder = False
+        Me.PowerButton4.Size = New System.Drawing.Size(608, 17)
+        Me.PowerButton4.TabIndex = 16
+        Me.PowerButton4.TabStop = False
+        Me.PowerButton4.Text = "F3 - Inserir   |   F4 - Cancelar   |   F5 - Gravar   |   F6 - Excluir   |   F7 - Foco" & _
+            " Busca   "
+        Me.PowerButton4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton4.TextMargins = "2;-1;0;0"
+        Me.PowerButton4.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdNoScheme
+        '
+        'PowerButtonMenuItem11
+        '
+        Me.PowerButtonMenuItem11.Index = 0
+        Me.PowerButtonMenuItem11.Shortcut = System.Windows.Forms.Shortcut.F2
+        Me.PowerButtonMenuItem11.SidebarImage = CType(resources.GetObject("PowerButtonMenuItem11.SidebarImage"), System.Drawing.Image)
+        Me.PowerButtonMenuItem11.Text = "&Clientes"
+        '
+        'PowerButtonMenuItem12
+        '
+        Me.PowerButtonMenuItem12.Index = 1
+        Me.PowerButtonMenuItem12.Text = "Contas à &Pagar"
+        '
+        'PowerButtonMenuItem13
+        '
+        Me.PowerButtonMenuItem13.Index = 2
+        Me.PowerButtonMenuItem13.Text = "&Produtos"
+        '
+        'panelDadosProduto
+        '
+        Me.panelDadosProduto.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.panelDadosProduto.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.panelDadosProduto.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.panelDadosProduto.Controls.Add(Me.GroupBox2)
+        Me.panelDadosProduto.Controls.Add(Me.GroupBox1)
+        Me.panelDadosProduto.Controls.Add(Me.GridControl2)
+        Me.panelDadosProduto.Location = New System.Drawing.Point(10, 42)
+        Me.panelDadosProduto.Name = "panelDadosProduto"
+        Me.panelDadosProduto.Size = New System.Drawing.Size(582, 470)
+        Me.panelDadosProduto.TabIndex = 0
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox2.Controls.Add(Me.btRestaurar)
+        Me.GroupBox2.Controls.Add(Me.cBoxPesquisa)
+        Me.GroupBox2.Controls.Add(Me.txtBuscaRapida)
+        Me.GroupBox2.Controls.Add(Me.btFiltrar)
+        Me.GroupBox2.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.GroupBox2.Location = New System.Drawing.Point(9, 152)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(562, 48)
+        Me.GroupBox2.TabIndex = 1
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = " Busca"
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox1.Controls.Add(Me.txtContador)
+        Me.GroupBox1.Controls.Add(Me.cbEstoque)
+        Me.GroupBox1.Controls.Add(Me.lblEstoque)
+        Me.GroupBox1.Controls.Add(Me.cbPontoProducao)
+        Me.GroupBox1.Controls.Add(Me.lblPontoProducao)
+        Me.GroupBox1.Controls.Add(Me.txtTerminal)
+        Me.GroupBox1.Controls.Add(Me.lblTerminal)
+        Me.GroupBox1.Controls.Add(Me.txtDataAtualizacao)
+        Me.GroupBox1.Controls.Add(Me.lblDataAtualizacao)
+        Me.GroupBox1.Controls.Add(Me.txtOperador)
+        Me.GroupBox1.Controls.Add(Me.lblOperador)
+        Me.GroupBox1.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.GroupBox1.Location = New System.Drawing.Point(9, 8)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(562, 136)
+        Me.GroupBox1.TabIndex = 0
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = " Cadastro"
+        '
+        'txtContador
+        '
+        Me.txtContador.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtContador.BackColor = System.Drawing.Color.White
+        Me.txtContador.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Clara
+        Me.txtContador.EnterTab = Controles.TextoNumerico.SimNao.Nao
+        Me.txtContador.Foco = Controles.TextoNumerico.TipoGotFocus.MaisczNoedRaOu
+        Me.txtContador.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtContador.ForeColor = System.Drawing.Color.Navy
+        Me.txtContador.Formatacao = Controles.TextoNumerico.TipoFormatacao.Numero
+        Me.txtContador.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.None
+        Me.txtContador.Location = New System.Drawing.Point(216, 40)
+        Me.txtContador.MaxLength = 8
+        Me.txtContador.Name = "txtContador"
+        Me.txtContador.ReadOnly = True
+        Me.txtContador.Size = New System.Drawing.Size(48, 20)
+        Me.txtContador.TabIndex = 269
+        Me.txtContador.Text = "Contador"
+        Me.txtContador.Visible = False
+        '
+        'cbEstoque
+        '
+        Me.cbEstoque.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbEstoque.Font = New System.Drawing.Font("Arial", 7.5!)
+        Me.cbEstoque.ForeColor = System.Drawing.Color.Navy
+        Me.cbEstoque.Location = New System.Drawing.Point(16, 104)
+        Me.cbEstoque.Name = "cbEstoque"
+        Me.cbEstoque.Size = New System.Drawing.Size(248, 20)
+        Me.cbEstoque.TabIndex = 2
+        '
+        'lblEstoque
+        '
+        Me.lblEstoque.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.lblEstoque.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblEstoque.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblEstoque.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblEstoque.Location = New System.Drawing.Point(16, 88)
+        Me.lblEstoque.Name = "lblEstoque"
+        Me.lblEstoque.Size = New System.Drawing.Size(98, 16)
+        Me.lblEstoque.TabIndex = 268
+        Me.lblEstoque.Text = "Estoque"
+        '
+        'cbPontoProducao
+        '
+        Me.cbPontoProducao.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbPontoProducao.Font = New System.Drawing.Font("Arial", 7.5!)
+        Me.cbPontoProducao.ForeColor = System.Drawing.Color.Navy
+        Me.cbPontoProducao.Items.AddRange(New Object() {"NENHUM", "COZINHA", "BAR", "COPA", "COPA 2", "COPA 3", "COPA 4", "COPA 5", "COPA 6", "COPA 7", "COPA 8", "COPA 9", "COPA 10"})
+        Me.cbPontoProducao.Location = New System.Drawing.Point(304, 64)
+        Me.cbPontoProducao.Name = "cbPontoProducao"
+        Me.cbPontoProducao.Size = New System.Drawing.Size(240, 20)
+        Me.cbPontoProducao.TabIndex = 1
+        '
+        'lblPontoProducao
+        '
+        Me.lblPontoProducao.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.lblPontoProducao.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPontoProducao.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblPontoProducao.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblPontoProducao.Location = New System.Drawing.Point(304, 48)
+        Me.lblPontoProducao.Name = "lblPontoProducao"
+        Me.lblPontoProducao.Size = New System.Drawing.Size(120, 16)
+        Me.lblPontoProducao.TabIndex = 266
+        Me.lblPontoProducao.Text = "Ponto de Produção"
+        '
+        'txtTerminal
+        '
+        Me.txtTerminal.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
+        Me.txtTerminal.BackColor = System.Drawing.Color.White
+        Me.txtTerminal.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Clara
+        Me.txtTerminal.EnterTab = Controles.TextoNumerico.SimNao.Nao
+        Me.txtTerminal.Foco = Controles.TextoNumerico.TipoGotFocus.MaisczNoedRaOu
+        Me.txtTerminal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtTerminal.ForeColor = System.Drawing.Color.Navy
+        Me.txtTerminal.Formatacao = Controles.TextoNumerico.TipoFormatacao.Numero
+        Me.txtTerminal.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.None
+        Me.txtTerminal.Location = New System.Drawing.Point(16, 64)
+        Me.txtTerminal.MaxLength = 8
+        Me.txtTerminal.Name = "txtTerminal"
+        Me.txtTerminal.Size = New System.Drawing.Size(248, 20)
+        Me.txtTerminal.TabIndex = 0
+        Me.txtTerminal.Text = ""
+        '
+        'lblTerminal
+        '
+        Me.lblTerminal.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTerminal.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblTerminal.Location = New System.Drawing.Point(16, 48)
+        Me.lblTerminal.Name = "lblTerminal"
+        Me.lblTerminal.Size = New System.Drawing.Size(88, 12)
+        Me.lblTerminal.TabIndex = 220
+        Me.lblTerminal.Text = "Nº Terminal"
+        Me.lblTerminal.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'txtDataAtualizacao
+        '
+        Me.txtDataAtualizacao.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDataAtualizacao.ForeColor = System.Drawing.Color.Navy
+        Me.txtDataAtualizacao.Location = New System.Drawing.Point(392, 24)
+        Me.txtDataAtualizacao.Name = "txtDataAtualizacao"
+        Me.txtDataAtualizacao.Size = New System.Drawing.Size(72, 12)
+        Me.txtDataAtualizacao.TabIndex = 217
+        Me.txtDataAtualizacao.Text = "10/06/2005"
+        Me.txtDataAtualizacao.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDataAtualizacao
+        '
+        Me.lblDataAtualizacao.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDataAtualizacao.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblDataAtualizacao.Location = New System.Drawing.Point(304, 24)
+        Me.lblDataAtualizacao.Name = "lblDataAtualizacao"
+        Me.lblDataAtualizacao.Size = New System.Drawing.Size(104, 12)
+        Me.lblDataAtualizacao.TabIndex = 216
+        Me.lblDataAtualizacao.Text = "Data Atualização:"
+        Me.lblDataAtualizacao.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'txtOperador
+        '
+        Me.txtOperador.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtOperador.ForeColor = System.Drawing.Color.Navy
+        Me.txtOperador.Location = New System.Drawing.Point(72, 24)
+        Me.txtOperador.Name = "txtOperador"
+        Me.txtOperador.Size = New System.Drawing.Size(152, 12)
+        Me.txtOperador.TabIndex = 214
+        Me.txtOperador.Text = "CARLOS PEREIRA"
+        Me.txtOperador.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblOperador
+        '
+        Me.lblOperador.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblOperador.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblOperador.Location = New System.Drawing.Point(16, 24)
+        Me.lblOperador.Name = "lblOperador"
+        Me.lblOperador.Size = New System.Drawing.Size(104, 12)
+        Me.lblOperador.TabIndex = 213
+        Me.lblOperador.Text = "Operador:"
+        Me.lblOperador.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'PowerButtonOperacoes
+        '
+        Me.PowerButtonOperacoes.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdStyleXP
+        Me.PowerButtonOperacoes.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButtonOperacoes.BorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PowerButtonOperacoes.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdNone
+        Me.PowerButtonOperacoes.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButtonOperacoes.DisabledGradient = True
+        Me.PowerButtonOperacoes.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButtonOperacoes.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButtonOperacoes.DisabledImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonOperacoes.DisabledImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButtonOperacoes.DownBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButtonOperacoes.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonOperacoes.DownGradient = True
+        Me.PowerButtonOperacoes.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(218, Byte), Integer), CType(CType(124, Byte), Integer))
+        Me.PowerButtonOperacoes.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(8, Byte), Integer))
+        Me.PowerButtonOperacoes.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdVariant2
+        Me.PowerButtonOperacoes.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdNoFlat
+        Me.PowerButtonOperacoes.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButtonOperacoes.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButtonOperacoes.Gradient = True
+        Me.PowerButtonOperacoes.GradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButtonOperacoes.GradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButtonOperacoes.Image = CType(resources.GetObject("PowerButtonOperacoes.Image"), System.Drawing.Image)
+        Me.PowerButtonOperacoes.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButtonOperacoes.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdNoChange
+        Me.PowerButtonOperacoes.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdLight
+        Me.PowerButtonOperacoes.ImageMargins = "5;2;5;5"
+        Me.PowerButtonOperacoes.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButtonOperacoes.Location = New System.Drawing.Point(0, 0)
+        Me.PowerButtonOperacoes.Menu = True
+        Me.PowerButtonOperacoes.MenuButtonStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle.asdRight
+        Me.PowerButtonOperacoes.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButtonOperacoes.MenuForeColor = System.Drawing.Color.Navy
+        Me.PowerButtonOperacoes.MenuItems.AddRange(New Pelvatra.PowerTouch.PowerButtonMenuItem() {Me.PbMenuNovo, Me.PbMenuCancelar, Me.PbMenuGravar, Me.PbMenuExcluir, Me.PbMenuFocoPesquisa})
+        Me.PowerButtonOperacoes.MenuSelectionForeColor = System.Drawing.Color.Black
+        Me.PowerButtonOperacoes.MenuSidebar = True
+        Me.PowerButtonOperacoes.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButtonOperacoes.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButtonOperacoes.MouseInGradient = True
+        Me.PowerButtonOperacoes.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.PowerButtonOperacoes.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.PowerButtonOperacoes.Name = "PowerButtonOperacoes"
+        Me.PowerButtonOperacoes.ShowDefaultBorder = False
+        Me.PowerButtonOperacoes.Size = New System.Drawing.Size(120, 32)
+        Me.PowerButtonOperacoes.TabIndex = 70
+        Me.PowerButtonOperacoes.TabStop = False
+        Me.PowerButtonOperacoes.Text = "&Operações"
+        Me.PowerButtonOperacoes.TextMargins = "0;0;-18;0"
+        Me.PowerButtonOperacoes.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdNoScheme
+        '
+        'PbMenuNovo
+        '
+        Me.PbMenuNovo.Index = 0
+        Me.PbMenuNovo.Shortcut = System.Windows.Forms.Shortcut.F3
+        Me.PbMenuNovo.Text = "Inserir Nova Ficha"
+        '
+        'PbMenuCancelar
+        '
+        Me.PbMenuCancelar.Enabled = False
+        Me.PbMenuCancelar.Index = 1
+        Me.PbMenuCancelar.Text = "Cancelar Operação"
+        '
+        'PbMenuGravar
+        '
+        Me.PbMenuGravar.Index = 2
+        Me.PbMenuGravar.Shortcut = System.Windows.Forms.Shortcut.F5
+        Me.PbMenuGravar.Text = "Gravar Dados na Ficha"
+        '
+        'PbMenuExcluir
+        '
+        Me.PbMenuExcluir.Index = 3
+        Me.PbMenuExcluir.Shortcut = System.Windows.Forms.Shortcut.F6
+        Me.PbMenuExcluir.Text = "Elimina Ficha"
+        '
+        'PbMenuFocoPesquisa
+        '
+        Me.PbMenuFocoPesquisa.Index = 4
+        Me.PbMenuFocoPesquisa.Shortcut = System.Windows.Forms.Shortcut.F7
+        Me.PbMenuFocoPesquisa.Text = "Foco Busca"
+        '
+        'FRM_Cadastro_Estoque_Terminais
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(198, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(602, 536)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.panelDadosProduto)
+        Me.Controls.Add(Me.PowerButtonFim)
+        Me.Controls.Add(Me.PowerButtonOperacoes)
+        Me.Controls.Add(Me.PowerButton4)
+        Me.Controls.Add(Me.PowerButtonProximo)
+        Me.Controls.Add(Me.PowerButtonAnterior)
+        Me.Controls.Add(Me.PowerButton7)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FRM_Cadastro_Estoque_Terminais"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Cadastro de Terminais x Estoque"
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageComboBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.panelDadosProduto.ResumeLayout(False)
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents PowerButton7 As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonProximo As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonMenuItem5 As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PowerButtonFim As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonAnterior As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonMenuItem4 As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents btRestaurar As Stimulsoft.Controls.StiButton
+    Friend WithEvents cBoxPesquisa As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents txtBuscaRapida As Controles.TextoNumerico
+    Friend WithEvents btFiltrar As Stimulsoft.Controls.StiButton
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemImageComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PowerButton4 As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonMenuItem11 As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PowerButtonMenuItem12 As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PowerButtonMenuItem13 As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents panelDadosProduto As System.Windows.Forms.Panel
+    Friend WithEvents txtOperador As System.Windows.Forms.Label
+    Friend WithEvents PowerButtonOperacoes As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuNovo As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCancelar As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuGravar As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExcluir As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents txtDataAtualizacao As System.Windows.Forms.Label
+    Friend WithEvents lblDataAtualizacao As System.Windows.Forms.Label
+    Friend WithEvents lblOperador As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents PbMenuFocoPesquisa As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents Col_Terminal As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_Local_Producao As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_Estoque As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_Operador As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents lblEstoque As System.Windows.Forms.Label
+    Friend WithEvents cbPontoProducao As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents lblPontoProducao As System.Windows.Forms.Label
+    Friend WithEvents txtTerminal As Controles.TextoNumerico
+    Friend WithEvents lblTerminal As System.Windows.Forms.Label
+    Friend WithEvents Col_Contador As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents cbEstoque As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents txtContador As Controles.TextoNumerico
+End Class

@@ -1,0 +1,59 @@
+Partial Class FRM_Cadastro_Livro_Caixa
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents PbMenuGravar As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExcluir As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCadastros As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuCadastroPlanoContas As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuRelatorios As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuMovimentacaoConta As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCadastroContasFinanceiras As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents cbNomeConta As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents cbLoja As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents cBoxPesquisa As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents PowerButtonProximo As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonAnterior As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonFim As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents txtDataBusca1 As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtDataBusca2 As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents lbla As System.Windows.Forms.Label
+    Friend WithEvents txtDataEmissao As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtContaCorrente As Controles.TextoNumerico
+    Friend WithEvents PbMenuCadastroFormasPgto As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCompensar As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuDescompensar As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuFocoPesquisa As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtControlePagamento As Controles.TextoNumerico
+    Friend WithEvents txtControleRecebimento As Controles.TextoNumerico
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PbMenuImprimirGrade As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents RepositoryItemLookUpEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents Col2_Controle As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col2_Compensado As DevExpress.XtraGrid.Columns.GridColumn
+    Protected WithEvents Col2_DtLcto As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col2_DtEmissao As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col2_Entrada As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col2_Saida As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col2_PL1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col2_PL2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col2_Historico1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col2_Cheque As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColunaSaldo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col2_Saldo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents txtnControle As System.Windows.Forms.Label
+    Friend WithEvents PbMenuCompensaUm As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCompensaTodos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtDataEmissaoNovo As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents PbMenuExportar As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportarExcel As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportarHtml As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportarTXT As Pelvatra.PowerTouch.PowerButtonMenuItem
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class FRM_Cadastro_Lojas
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,11 @@
+Imports ClassesMisterChefNet.Cmd_Cadastro_Empresas
+Imports ClassesMisterChefNet.Cmd_Cadastro_Fornecedor
+Imports ClassesMisterChefNet.Cmd_Cadastro
+Imports ClassesMisterChefNet.Cmd_Pessoa
+Imports ClassesMisterChefNet.Cmd_Manager
+
+Partial Public Class FRM_Cadastro_Lojas
+    Inherits DevExpress.XtraEditors.XtraForm
+
+
+End Class

@@ -1,0 +1,27 @@
+Partial Class FRM_Cadastro_Perfil_Usuario
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents lblCidade As System.Windows.Forms.Label
+    Friend WithEvents txtBairro As Controles.TextoNumerico
+    Friend WithEvents lblBairro As System.Windows.Forms.Label
+    Friend WithEvents txtNomeRua As Controles.TextoNumerico
+    Friend WithEvents lblNomeRua As System.Windows.Forms.Label
+    Friend WithEvents txtUF As Controles.TextoNumerico
+    Friend WithEvents lblUF As System.Windows.Forms.Label
+    Friend WithEvents txtCEP As Controles.TextoNumerico
+    Friend WithEvents lblCEP As System.Windows.Forms.Label
+    Friend WithEvents txtTaxaEntrega As Controles.TextoNumerico
+    Friend WithEvents lblTaxaEntrega As System.Windows.Forms.Label
+    Friend WithEvents txtObservacao As Controles.TextoNumerico
+    Friend WithEvents lblObservacao As System.Windows.Forms.Label
+    Friend WithEvents Col_Contador As DevExpress.XtraGrid.Columns.GridColumn
+    Protected WithEvents Col_Rua As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_Bairro As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_Cidade As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_UF As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_Tipo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_TxEntrega As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_CEP As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PbMenuMapa As Pelvatra.PowerTouch.PowerButtonMenuItem
+
+End Class

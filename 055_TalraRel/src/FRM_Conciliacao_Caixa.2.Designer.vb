@@ -1,0 +1,4 @@
+Partial Class FRM_Conciliacao_Caixa
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

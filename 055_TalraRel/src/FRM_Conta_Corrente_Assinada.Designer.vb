@@ -1,0 +1,53 @@
+Partial Public Class FRM_Conta_Corrente_Assinada
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents Col_DataCaixa As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_Entrada As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Protected WithEvents Col_Saida As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemCalcEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents RepositoryItemLookUpEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents RepositoryItemCheckEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtSaldoAtual As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents Col_Codigo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_Produto As DevExpress.XtraGrid.Columns.GridColumn
+    Protected WithEvents Col_Quantidade As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_Valor As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_Cupom As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_Caixa As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbla As System.Windows.Forms.Label
+    Friend WithEvents txtDataBusca1 As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtDataBusca2 As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents btFiltrar As Stimulsoft.Controls.StiButton
+    Friend WithEvents btCompleto As Stimulsoft.Controls.StiButton
+    Friend WithEvents Col_Controle As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PbMenuExtrato40Col As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExtrato80Col As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuProdutos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuProdutosContaSelecionada As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExtratoTodos40Col As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuProdutosTodos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Col_Marcar As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PbMenuMarcarTodos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuDesmarcarTodos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents Col_Fechamento As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PbMenuLimpa As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents cbLoja As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents lblLoja As System.Windows.Forms.Label
+    Friend WithEvents PbMenuDeletarRegistro As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents pbDownConsumo As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents pbUpConsumo As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbLimpaTxtTela As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents chkBloqueado As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PowerButton1 As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButton2 As Pelvatra.PowerTouch.PowerButton
+End Class

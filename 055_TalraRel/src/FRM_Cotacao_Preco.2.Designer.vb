@@ -1,0 +1,49 @@
+Partial Class FRM_Cotacao_Preco
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents lblPrecoCompra As System.Windows.Forms.Label
+    Friend WithEvents txtCodigoProduto As Controles.TextoNumerico
+    Friend WithEvents txtFornecedor As Controles.TextoNumerico
+    Friend WithEvents txtUnidadeCompra As Controles.TextoNumerico
+    Friend WithEvents txtFator As Controles.TextoNumerico
+    Friend WithEvents lblFator As System.Windows.Forms.Label
+    Friend WithEvents lblUnCompra As System.Windows.Forms.Label
+    Friend WithEvents PbMenuOperacoesEncomendar As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents BtAtualizaLista As Stimulsoft.Controls.StiButton
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridControlLojas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents PbMenuOperacoesSelecionarProduto As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cbTipoListagem As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents Calendario As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents EditaTexto As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents GBoxLojas As System.Windows.Forms.GroupBox
+    Friend WithEvents PwBtCadastros As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuCadastroComposicoes As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCadastroEstoque As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCadastroGrupoSubgrupo As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCadastroLojas As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCadastroProdutos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuMarcarTodasLojas As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents lblOperador As System.Windows.Forms.Label
+    Friend WithEvents chkEncerrada As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents txtCodigoCotacao As System.Windows.Forms.Label
+    Friend WithEvents txtResponsavel As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtDataCotacao As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Botao_Adicionar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PbMenuOperacoesEnviarCotacaoSite As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+End Class

@@ -1,0 +1,57 @@
+Partial Class FRM_Cotacao_Preco
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents PbMenuImprimeProdutos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ColQuantidade As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PbMenuExportar As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuExportarHtml As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportarTXT As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents ColPreço As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColFornecedor As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColValor As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColPagamento As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColEntrega As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents StiButton1 As Stimulsoft.Controls.StiButton
+    Friend WithEvents ColFornecedor1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColFornecedor2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColFornecedor3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColFornecedor4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents StiButton2 As Stimulsoft.Controls.StiButton
+    Friend WithEvents ColUnidade As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cbFornecedor1 As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents cbFornecedor2 As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cbFornecedor4 As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cbFornecedor3 As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents chkFornecedor1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFornecedor2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFornecedor3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFornecedor4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PbMenuImpressos As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuOperacoes As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuOperacoesGravar As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesPesquisar As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuSelecionaProdutos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesSelecionarGrupos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesSelecionarSubgrupos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesSelecionarFornecedores As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesCancelamento As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesCancelamentoLinha As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesCancelamentoTotal As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesDadosProdutos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents lblFornecedor As System.Windows.Forms.Label
+    Friend WithEvents txtGrupo As Controles.TextoNumerico
+    Friend WithEvents txtSubgrupo As Controles.TextoNumerico
+    Friend WithEvents lblGrupo As System.Windows.Forms.Label
+    Friend WithEvents lblSubgrupo As System.Windows.Forms.Label
+    Friend WithEvents lblNomeProduto As System.Windows.Forms.Label
+    Friend WithEvents txtNomeProduto As Controles.TextoNumerico
+    Friend WithEvents lblCodigoProduto As System.Windows.Forms.Label
+    Friend WithEvents txtPrecoCompra As Controles.TextoNumerico
+End Class

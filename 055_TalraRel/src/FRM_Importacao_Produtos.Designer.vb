@@ -1,0 +1,700 @@
+Partial Public Class FRM_Importacao_Produtos
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents PbBarraRodape As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButton1 As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButton3 As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonMenuItem1 As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PowerButton2 As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PowerButtonMenuItem2 As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PowerButton6 As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents RepositoryItemLookUpEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents pbControl3 As DevExpress.XtraEditors.ProgressBarControl
+    Friend WithEvents AxActiveZip1 As AxACTIVEZIPLib.AxActiveZip
+    Friend WithEvents PbText As Pelvatra.PowerTouch.PowerButton
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(FRM_Importacao_Produtos))
+        Me.PowerButton3 = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButtonMenuItem1 = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PbBarraRodape = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButton1 = New Pelvatra.PowerTouch.PowerButton
+        Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl
+        Me.PbText = New Pelvatra.PowerTouch.PowerButton
+        Me.pbControl3 = New DevExpress.XtraEditors.ProgressBarControl
+        Me.GridControl2 = New DevExpress.XtraGrid.GridControl
+        Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.GridColumn1 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.RepositoryItemCalcEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+        Me.RepositoryItemLookUpEdit2 = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+        Me.GridView4 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.AxActiveZip1 = New AxACTIVEZIPLib.AxActiveZip
+        Me.PowerButton2 = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButtonMenuItem2 = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PowerButton6 = New Pelvatra.PowerTouch.PowerButton
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl1.SuspendLayout()
+        CType(Me.pbControl3.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCalcEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemLookUpEdit2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.AxActiveZip1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PowerButton3
+        '
+        Me.PowerButton3.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.Segoe
+        Me.PowerButton3.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButton3.BorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PowerButton3.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.Click
+        Me.PowerButton3.DisabledFont = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.PowerButton3.DisabledForeColor = System.Drawing.Color.FromArgb(CType(128, Byte), CType(128, Byte), CType(128, Byte))
+        Me.PowerButton3.DisabledGradient = True
+        Me.PowerButton3.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(97, Byte), CType(135, Byte), CType(208, Byte))
+        Me.PowerButton3.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.PowerButton3.DisabledImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton3.DisabledImageTransparentColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(0, Byte), CType(255, Byte))
+        Me.PowerButton3.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PowerButton3.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton3.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(97, Byte), CType(135, Byte), CType(208, Byte))
+        Me.PowerButton3.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.PowerButton3.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.Symmetrical
+        Me.PowerButton3.EnableDownProperties = False
+        Me.PowerButton3.EnableMouseInProperties = False
+        Me.PowerButton3.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.Flat
+        Me.PowerButton3.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButton3.ForeColor = System.Drawing.Color.White
+        Me.PowerButton3.Gradient = True
+        Me.PowerButton3.GradientColor1 = System.Drawing.Color.FromArgb(CType(97, Byte), CType(135, Byte), CType(208, Byte))
+        Me.PowerButton3.GradientColor2 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.PowerButton3.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.PowerButton3.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.Lighten70
+        Me.PowerButton3.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.Lighten60
+        Me.PowerButton3.ImageMargins = "5;5;5;5"
+        Me.PowerButton3.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(0, Byte), CType(255, Byte))
+        Me.PowerButton3.Location = New System.Drawing.Point(96, 384)
+        Me.PowerButton3.MenuButtonStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle.Bar
+        Me.PowerButton3.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton3.MenuItems.AddRange(New Pelvatra.PowerTouch.PowerButtonMenuItem() {Me.PowerButtonMenuItem1})
+        Me.PowerButton3.MenuSidebar = True
+        Me.PowerButton3.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PowerButton3.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButton3.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(97, Byte), CType(135, Byte), CType(208, Byte))
+        Me.PowerButton3.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.PowerButton3.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.Click
+        Me.PowerButton3.Name = "PowerButton3"
+        Me.PowerButton3.ShowDefaultBorder = False
+        Me.PowerButton3.Size = New System.Drawing.Size(440, 17)
+        Me.PowerButton3.TabIndex = 431
+        Me.PowerButton3.TabStop = False
+        Me.PowerButton3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton3.TextMargins = "2;0;0;0"
+        Me.PowerButton3.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.Custom
+        '
+        'PowerButtonMenuItem1
+        '
+        Me.PowerButtonMenuItem1.Index = 0
+        Me.PowerButtonMenuItem1.Shortcut = System.Windows.Forms.Shortcut.F4
+        Me.PowerButtonMenuItem1.SidebarImage = CType(resources.GetObject("PowerButtonMenuItem1.SidebarImage"), System.Drawing.Image)
+        Me.PowerButtonMenuItem1.Text = "Fechar Conta"
+        '
+        'PbBarraRodape
+        '
+        Me.PbBarraRodape.Active = False
+        Me.PbBarraRodape.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PbBarraRodape.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.Segoe
+        Me.PbBarraRodape.BackColor = System.Drawing.SystemColors.Control
+        Me.PbBarraRodape.BorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PbBarraRodape.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.Default
+        Me.PbBarraRodape.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PbBarraRodape.DisabledGradient = True
+        Me.PbBarraRodape.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(125, Byte), CType(165, Byte), CType(224, Byte))
+        Me.PbBarraRodape.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(203, Byte), CType(225, Byte), CType(252, Byte))
+        Me.PbBarraRodape.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PbBarraRodape.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PbBarraRodape.DownGradient = True
+        Me.PbBarraRodape.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PbBarraRodape.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PbBarraRodape.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.Symmetrical
+        Me.PbBarraRodape.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.Flat
+        Me.PbBarraRodape.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.PbBarraRodape.ForeColor = System.Drawing.Color.Navy
+        Me.PbBarraRodape.Gradient = True
+        Me.PbBarraRodape.GradientColor1 = System.Drawing.Color.FromArgb(CType(203, Byte), CType(225, Byte), CType(252, Byte))
+        Me.PbBarraRodape.GradientColor2 = System.Drawing.Color.FromArgb(CType(125, Byte), CType(165, Byte), CType(224, Byte))
+        Me.PbBarraRodape.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PbBarraRodape.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.Lighten70
+        Me.PbBarraRodape.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.Lighten60
+        Me.PbBarraRodape.ImageMargins = "3;0;0;0"
+        Me.PbBarraRodape.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(0, Byte), CType(255, Byte))
+        Me.PbBarraRodape.Location = New System.Drawing.Point(0, 88)
+        Me.PbBarraRodape.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PbBarraRodape.MenuForeColor = System.Drawing.Color.Navy
+        Me.PbBarraRodape.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PbBarraRodape.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PbBarraRodape.MouseInGradient = True
+        Me.PbBarraRodape.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PbBarraRodape.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PbBarraRodape.Name = "PbBarraRodape"
+        Me.PbBarraRodape.ShowDefaultBorder = False
+        Me.PbBarraRodape.ShowMenuButtonTriangle = False
+        Me.PbBarraRodape.Size = New System.Drawing.Size(560, 19)
+        Me.PbBarraRodape.TabIndex = 5
+        Me.PbBarraRodape.TabStop = False
+        Me.PbBarraRodape.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PbBarraRodape.TextMargins = "2;0;0;0"
+        Me.PbBarraRodape.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.Custom
+        '
+        'PowerButton1
+        '
+        Me.PowerButton1.Active = False
+        Me.PowerButton1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PowerButton1.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.Segoe
+        Me.PowerButton1.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButton1.BorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PowerButton1.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.Default
+        Me.PowerButton1.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PowerButton1.DisabledGradient = True
+        Me.PowerButton1.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(125, Byte), CType(165, Byte), CType(224, Byte))
+        Me.PowerButton1.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(203, Byte), CType(225, Byte), CType(252, Byte))
+        Me.PowerButton1.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PowerButton1.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton1.DownGradient = True
+        Me.PowerButton1.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PowerButton1.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PowerButton1.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.Symmetrical
+        Me.PowerButton1.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.Flat
+        Me.PowerButton1.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton1.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButton1.Gradient = True
+        Me.PowerButton1.GradientColor1 = System.Drawing.Color.FromArgb(CType(203, Byte), CType(225, Byte), CType(252, Byte))
+        Me.PowerButton1.GradientColor2 = System.Drawing.Color.FromArgb(CType(125, Byte), CType(165, Byte), CType(224, Byte))
+        Me.PowerButton1.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton1.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.Lighten70
+        Me.PowerButton1.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.Lighten60
+        Me.PowerButton1.ImageMargins = "3;0;0;0"
+        Me.PowerButton1.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(0, Byte), CType(255, Byte))
+        Me.PowerButton1.Location = New System.Drawing.Point(0, -24)
+        Me.PowerButton1.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton1.MenuForeColor = System.Drawing.Color.Navy
+        Me.PowerButton1.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PowerButton1.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButton1.MouseInGradient = True
+        Me.PowerButton1.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PowerButton1.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PowerButton1.Name = "PowerButton1"
+        Me.PowerButton1.ShowDefaultBorder = False
+        Me.PowerButton1.ShowMenuButtonTriangle = False
+        Me.PowerButton1.Size = New System.Drawing.Size(560, 24)
+        Me.PowerButton1.TabIndex = 0
+        Me.PowerButton1.TabStop = False
+        Me.PowerButton1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton1.TextMargins = "2;0;0;0"
+        Me.PowerButton1.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.Custom
+        '
+        'PanelControl1
+        '
+        Me.PanelControl1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PanelControl1.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.PanelControl1.Appearance.Options.UseBackColor = True
+        Me.PanelControl1.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.PanelControl1.Controls.Add(Me.PbText)
+        Me.PanelControl1.Controls.Add(Me.pbControl3)
+        Me.PanelControl1.Controls.Add(Me.GridControl2)
+        Me.PanelControl1.Controls.Add(Me.AxActiveZip1)
+        Me.PanelControl1.Location = New System.Drawing.Point(8, 8)
+        Me.PanelControl1.Name = "PanelControl1"
+        Me.PanelControl1.Size = New System.Drawing.Size(536, 48)
+        Me.PanelControl1.TabIndex = 0
+        Me.PanelControl1.TabStop = True
+        Me.PanelControl1.Text = "PanelControl1"
+        '
+        'PbText
+        '
+        Me.PbText.Active = False
+        Me.PbText.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.PbText.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.Segoe
+        Me.PbText.BackColor = System.Drawing.SystemColors.Control
+        Me.PbText.Bevel = 0
+        Me.PbText.BorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PbText.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.Default
+        Me.PbText.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.Click
+        Me.PbText.CornerStyle = "10;10;10;10"
+        Me.PbText.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PbText.DisabledFont = New System.Drawing.Font("Arial", 14.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.PbText.DisabledForeColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(255, Byte))
+        Me.PbText.DisabledGradient = True
+        Me.PbText.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(50, Byte), CType(205, Byte), CType(50, Byte))
+        Me.PbText.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(0, Byte), CType(128, Byte), CType(0, Byte))
+        Me.PbText.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PbText.DownFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.PbText.DownGradient = True
+        Me.PbText.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(50, Byte), CType(205, Byte), CType(50, Byte))
+        Me.PbText.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(0, Byte), CType(128, Byte), CType(0, Byte))
+        Me.PbText.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.Symmetrical
+        Me.PbText.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.Flat
+        Me.PbText.Font = New System.Drawing.Font("Arial", 16.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PbText.ForeColor = System.Drawing.Color.WhiteSmoke
+        Me.PbText.Gradient = True
+        Me.PbText.GradientColor1 = System.Drawing.Color.FromArgb(CType(50, Byte), CType(205, Byte), CType(50, Byte))
+        Me.PbText.GradientColor2 = System.Drawing.Color.FromArgb(CType(0, Byte), CType(128, Byte), CType(0, Byte))
+        Me.PbText.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PbText.Location = New System.Drawing.Point(76, 4)
+        Me.PbText.Menu = True
+        Me.PbText.MenuButtonStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle.Bar
+        Me.PbText.MenuSelectionBackColor = System.Drawing.Color.FromArgb(CType(106, Byte), CType(140, Byte), CType(203, Byte))
+        Me.PbText.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PbText.MouseInBorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.Default
+        Me.PbText.MouseInFont = New System.Drawing.Font("Arial", 14.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.PbText.MouseInGradient = True
+        Me.PbText.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(50, Byte), CType(205, Byte), CType(50, Byte))
+        Me.PbText.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(0, Byte), CType(128, Byte), CType(0, Byte))
+        Me.PbText.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.Click
+        Me.PbText.Name = "PbText"
+        Me.PbText.ShowDefaultBorder = False
+        Me.PbText.ShowMenuButtonTriangle = False
+        Me.PbText.Size = New System.Drawing.Size(384, 40)
+        Me.PbText.TabIndex = 451
+        Me.PbText.TabStop = False
+        Me.PbText.Text = "Aguarde, baixando arquivos..."
+        Me.PbText.TextMargins = "0;0;0;0"
+        Me.PbText.TextWrap = True
+        Me.PbText.Visible = False
+        Me.PbText.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.Custom
+        '
+        'pbControl3
+        '
+        Me.pbControl3.EditValue = 100
+        Me.pbControl3.Location = New System.Drawing.Point(8, 8)
+        Me.pbControl3.Name = "pbControl3"
+        Me.pbControl3.Properties.AccessibleName = "custom"
+        Me.pbControl3.Properties.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(172, Byte), CType(204, Byte), CType(247, Byte))
+        Me.pbControl3.Properties.Appearance.Options.UseBackColor = True
+        Me.pbControl3.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.HotFlat
+        Me.pbControl3.Properties.EndColor = System.Drawing.Color.MidnightBlue
+        Me.pbControl3.Properties.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.pbControl3.Properties.LookAndFeel.UseWindowsXPTheme = False
+        Me.pbControl3.Properties.ProgressViewStyle = DevExpress.XtraEditors.Controls.ProgressViewStyle.Solid
+        Me.pbControl3.Properties.StartColor = System.Drawing.Color.CornflowerBlue
+        Me.pbControl3.Size = New System.Drawing.Size(520, 32)
+        Me.pbControl3.TabIndex = 49
+        Me.pbControl3.TabStop = False
+        Me.pbControl3.Visible = False
+        '
+        'GridControl2
+        '
+        Me.GridControl2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        '
+        'GridControl2.EmbeddedNavigator
+        '
+        Me.GridControl2.EmbeddedNavigator.Name = ""
+        Me.GridControl2.Location = New System.Drawing.Point(8, 56)
+        Me.GridControl2.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControl2.MainView = Me.GridView1
+        Me.GridControl2.Name = "GridControl2"
+        Me.GridControl2.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCalcEdit1, Me.RepositoryItemLookUpEdit2})
+        Me.GridControl2.Size = New System.Drawing.Size(512, 0)
+        Me.GridControl2.TabIndex = 0
+        Me.GridControl2.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView1, Me.GridView4})
+        '
+        'GridView1
+        '
+        Me.GridView1.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(221, Byte), CType(236, Byte), CType(254, Byte))
+        Me.GridView1.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(132, Byte), CType(171, Byte), CType(228, Byte))
+        Me.GridView1.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(221, Byte), CType(236, Byte), CType(254, Byte))
+        Me.GridView1.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView1.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView1.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView1.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(247, Byte), CType(251, Byte), CType(255, Byte))
+        Me.GridView1.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(154, Byte), CType(190, Byte), CType(243, Byte))
+        Me.GridView1.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(247, Byte), CType(251, Byte), CType(255, Byte))
+        Me.GridView1.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView1.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView1.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView1.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView1.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(231, Byte), CType(242, Byte), CType(254, Byte))
+        Me.GridView1.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView1.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(221, Byte), CType(236, Byte), CType(254, Byte))
+        Me.GridView1.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(132, Byte), CType(171, Byte), CType(228, Byte))
+        Me.GridView1.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(221, Byte), CType(236, Byte), CType(254, Byte))
+        Me.GridView1.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView1.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView1.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView1.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(62, Byte), CType(109, Byte), CType(185, Byte))
+        Me.GridView1.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView1.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView1.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(59, Byte), CType(97, Byte), CType(156, Byte))
+        Me.GridView1.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView1.Appearance.FocusedCell.BackColor = System.Drawing.Color.FromArgb(CType(49, Byte), CType(106, Byte), CType(197, Byte))
+        Me.GridView1.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.Appearance.FocusedCell.ForeColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView1.Appearance.FocusedCell.Options.UseFont = True
+        Me.GridView1.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView1.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(49, Byte), CType(106, Byte), CType(197, Byte))
+        Me.GridView1.Appearance.FocusedRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.FocusedRow.Options.UseFont = True
+        Me.GridView1.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(221, Byte), CType(236, Byte), CType(254, Byte))
+        Me.GridView1.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(132, Byte), CType(171, Byte), CType(228, Byte))
+        Me.GridView1.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(221, Byte), CType(236, Byte), CType(254, Byte))
+        Me.GridView1.Appearance.FooterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Red
+        Me.GridView1.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView1.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView1.Appearance.FooterPanel.Options.UseFont = True
+        Me.GridView1.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView1.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(193, Byte), CType(216, Byte), CType(247, Byte))
+        Me.GridView1.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(193, Byte), CType(216, Byte), CType(247, Byte))
+        Me.GridView1.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView1.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView1.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView1.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(193, Byte), CType(216, Byte), CType(247, Byte))
+        Me.GridView1.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(193, Byte), CType(216, Byte), CType(247, Byte))
+        Me.GridView1.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView1.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView1.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView1.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(62, Byte), CType(109, Byte), CType(185, Byte))
+        Me.GridView1.Appearance.GroupPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView1.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView1.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(193, Byte), CType(216, Byte), CType(247, Byte))
+        Me.GridView1.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(193, Byte), CType(216, Byte), CType(247, Byte))
+        Me.GridView1.Appearance.GroupRow.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.GroupRow.ForeColor = System.Drawing.Color.Black
+        Me.GridView1.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView1.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView1.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(221, Byte), CType(236, Byte), CType(254, Byte))
+        Me.GridView1.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(132, Byte), CType(171, Byte), CType(228, Byte))
+        Me.GridView1.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(221, Byte), CType(236, Byte), CType(254, Byte))
+        Me.GridView1.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView1.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView1.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView1.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView1.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView1.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView1.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(106, Byte), CType(153, Byte), CType(228, Byte))
+        Me.GridView1.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(CType(208, Byte), CType(224, Byte), CType(251, Byte))
+        Me.GridView1.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(99, Byte), CType(127, Byte), CType(196, Byte))
+        Me.GridView1.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView1.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.OddRow.Options.UseFont = True
+        Me.GridView1.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(249, Byte), CType(252, Byte), CType(255, Byte))
+        Me.GridView1.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(88, Byte), CType(129, Byte), CType(185, Byte))
+        Me.GridView1.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView1.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView1.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.Row.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView1.Appearance.Row.Options.UseBackColor = True
+        Me.GridView1.Appearance.Row.Options.UseFont = True
+        Me.GridView1.Appearance.Row.Options.UseForeColor = True
+        Me.GridView1.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView1.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(69, Byte), CType(126, Byte), CType(217, Byte))
+        Me.GridView1.Appearance.SelectedRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView1.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView1.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView1.Appearance.SelectedRow.Options.UseFont = True
+        Me.GridView1.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView1.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(99, Byte), CType(127, Byte), CType(196, Byte))
+        Me.GridView1.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView1.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
+        Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn1, Me.GridColumn2})
+        Me.GridView1.CustomizationFormBounds = New System.Drawing.Rectangle(806, 491, 208, 154)
+        Me.GridView1.GridControl = Me.GridControl2
+        Me.GridView1.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.Hidden
+        Me.GridView1.GroupPanelText = "Clique na coluna, arraste e solte aqui pra agrupar."
+        Me.GridView1.GroupRowHeight = 0
+        Me.GridView1.Name = "GridView1"
+        Me.GridView1.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView1.OptionsNavigation.EnterMoveNextColumn = True
+        Me.GridView1.OptionsNavigation.UseTabKey = False
+        Me.GridView1.OptionsPrint.PrintDetails = True
+        Me.GridView1.OptionsPrint.PrintFilterInfo = True
+        Me.GridView1.OptionsPrint.PrintPreview = True
+        Me.GridView1.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView1.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView1.OptionsView.ShowHorzLines = False
+        Me.GridView1.OptionsView.ShowIndicator = False
+        Me.GridView1.PaintStyleName = "MixedXP"
+        '
+        'GridColumn1
+        '
+        Me.GridColumn1.Caption = "CAMPO"
+        Me.GridColumn1.FieldName = "COLUMN_NAME"
+        Me.GridColumn1.Name = "GridColumn1"
+        Me.GridColumn1.Visible = True
+        Me.GridColumn1.VisibleIndex = 0
+        '
+        'GridColumn2
+        '
+        Me.GridColumn2.Caption = "TIPO"
+        Me.GridColumn2.FieldName = "DATA_TYPE"
+        Me.GridColumn2.Name = "GridColumn2"
+        Me.GridColumn2.Visible = True
+        Me.GridColumn2.VisibleIndex = 1
+        '
+        'RepositoryItemCalcEdit1
+        '
+        Me.RepositoryItemCalcEdit1.AutoHeight = False
+        Me.RepositoryItemCalcEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemCalcEdit1.Name = "RepositoryItemCalcEdit1"
+        '
+        'RepositoryItemLookUpEdit2
+        '
+        Me.RepositoryItemLookUpEdit2.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.RepositoryItemLookUpEdit2.Appearance.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit2.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit2.Appearance.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit2.Appearance.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDown.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDown.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDown.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDown.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDownHeader.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDownHeader.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDownHeader.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit2.AppearanceDropDownHeader.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit2.AppearanceFocused.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit2.AppearanceFocused.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit2.AppearanceFocused.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit2.AppearanceFocused.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit2.AutoHeight = False
+        Me.RepositoryItemLookUpEdit2.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemLookUpEdit2.CaseSensitiveSearch = True
+        Me.RepositoryItemLookUpEdit2.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.RepositoryItemLookUpEdit2.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Código Conta", "Código", 10, DevExpress.Utils.FormatType.None, "", False, DevExpress.Utils.HorzAlignment.Default, DevExpress.Data.ColumnSortOrder.None), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Nome Conta", "Conta", 25, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Default, DevExpress.Data.ColumnSortOrder.Ascending)})
+        Me.RepositoryItemLookUpEdit2.Name = "RepositoryItemLookUpEdit2"
+        Me.RepositoryItemLookUpEdit2.NullText = ""
+        Me.RepositoryItemLookUpEdit2.PopupBorderStyle = DevExpress.XtraEditors.Controls.PopupBorderStyles.Flat
+        Me.RepositoryItemLookUpEdit2.ValidateOnEnterKey = True
+        '
+        'GridView4
+        '
+        Me.GridView4.GridControl = Me.GridControl2
+        Me.GridView4.Name = "GridView4"
+        '
+        'AxActiveZip1
+        '
+        Me.AxActiveZip1.ContainingControl = Me
+        Me.AxActiveZip1.Enabled = True
+        Me.AxActiveZip1.Location = New System.Drawing.Point(488, -8)
+        Me.AxActiveZip1.Name = "AxActiveZip1"
+        Me.AxActiveZip1.OcxState = CType(resources.GetObject("AxActiveZip1.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.AxActiveZip1.Size = New System.Drawing.Size(32, 32)
+        Me.AxActiveZip1.TabIndex = 452
+        '
+        'PowerButton2
+        '
+        Me.PowerButton2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PowerButton2.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.Segoe
+        Me.PowerButton2.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButton2.BorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PowerButton2.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.Click
+        Me.PowerButton2.DisabledFont = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.PowerButton2.DisabledForeColor = System.Drawing.Color.FromArgb(CType(128, Byte), CType(128, Byte), CType(128, Byte))
+        Me.PowerButton2.DisabledGradient = True
+        Me.PowerButton2.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(97, Byte), CType(135, Byte), CType(208, Byte))
+        Me.PowerButton2.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.PowerButton2.DisabledImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton2.DisabledImageTransparentColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(0, Byte), CType(255, Byte))
+        Me.PowerButton2.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PowerButton2.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton2.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(97, Byte), CType(135, Byte), CType(208, Byte))
+        Me.PowerButton2.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.PowerButton2.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.Symmetrical
+        Me.PowerButton2.EnableDownProperties = False
+        Me.PowerButton2.EnableMouseInProperties = False
+        Me.PowerButton2.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.Flat
+        Me.PowerButton2.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButton2.ForeColor = System.Drawing.Color.White
+        Me.PowerButton2.Gradient = True
+        Me.PowerButton2.GradientColor1 = System.Drawing.Color.FromArgb(CType(97, Byte), CType(135, Byte), CType(208, Byte))
+        Me.PowerButton2.GradientColor2 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.PowerButton2.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.PowerButton2.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.Lighten70
+        Me.PowerButton2.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.Lighten60
+        Me.PowerButton2.ImageMargins = "5;5;5;5"
+        Me.PowerButton2.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(0, Byte), CType(255, Byte))
+        Me.PowerButton2.Location = New System.Drawing.Point(72, 416)
+        Me.PowerButton2.MenuButtonStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle.Bar
+        Me.PowerButton2.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton2.MenuItems.AddRange(New Pelvatra.PowerTouch.PowerButtonMenuItem() {Me.PowerButtonMenuItem2})
+        Me.PowerButton2.MenuSidebar = True
+        Me.PowerButton2.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PowerButton2.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButton2.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(97, Byte), CType(135, Byte), CType(208, Byte))
+        Me.PowerButton2.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.PowerButton2.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.Click
+        Me.PowerButton2.Name = "PowerButton2"
+        Me.PowerButton2.ShowDefaultBorder = False
+        Me.PowerButton2.Size = New System.Drawing.Size(352, 21)
+        Me.PowerButton2.TabIndex = 3
+        Me.PowerButton2.TabStop = False
+        Me.PowerButton2.Text = "Nº Cartão"
+        Me.PowerButton2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton2.TextMargins = "2;0;0;0"
+        Me.PowerButton2.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.Custom
+        '
+        'PowerButtonMenuItem2
+        '
+        Me.PowerButtonMenuItem2.Index = 0
+        Me.PowerButtonMenuItem2.Shortcut = System.Windows.Forms.Shortcut.F4
+        Me.PowerButtonMenuItem2.SidebarImage = CType(resources.GetObject("PowerButtonMenuItem2.SidebarImage"), System.Drawing.Image)
+        Me.PowerButtonMenuItem2.Text = "Fechar Conta"
+        '
+        'PowerButton6
+        '
+        Me.PowerButton6.Active = False
+        Me.PowerButton6.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PowerButton6.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.Segoe
+        Me.PowerButton6.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButton6.BorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PowerButton6.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.Default
+        Me.PowerButton6.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButton6.DisabledGradient = True
+        Me.PowerButton6.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(125, Byte), CType(165, Byte), CType(224, Byte))
+        Me.PowerButton6.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(203, Byte), CType(225, Byte), CType(252, Byte))
+        Me.PowerButton6.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PowerButton6.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton6.DownGradient = True
+        Me.PowerButton6.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PowerButton6.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PowerButton6.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.Symmetrical
+        Me.PowerButton6.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.Flat
+        Me.PowerButton6.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButton6.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButton6.Gradient = True
+        Me.PowerButton6.GradientColor1 = System.Drawing.Color.FromArgb(CType(203, Byte), CType(225, Byte), CType(252, Byte))
+        Me.PowerButton6.GradientColor2 = System.Drawing.Color.FromArgb(CType(125, Byte), CType(165, Byte), CType(224, Byte))
+        Me.PowerButton6.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton6.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.Lighten70
+        Me.PowerButton6.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.Lighten60
+        Me.PowerButton6.ImageMargins = "3;0;0;0"
+        Me.PowerButton6.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(0, Byte), CType(255, Byte))
+        Me.PowerButton6.Location = New System.Drawing.Point(0, 63)
+        Me.PowerButton6.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton6.MenuForeColor = System.Drawing.Color.Navy
+        Me.PowerButton6.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PowerButton6.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButton6.MouseInGradient = True
+        Me.PowerButton6.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PowerButton6.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PowerButton6.Name = "PowerButton6"
+        Me.PowerButton6.ShowDefaultBorder = False
+        Me.PowerButton6.ShowMenuButtonTriangle = False
+        Me.PowerButton6.Size = New System.Drawing.Size(560, 19)
+        Me.PowerButton6.TabIndex = 436
+        Me.PowerButton6.TabStop = False
+        Me.PowerButton6.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton6.TextMargins = "0;0;0;0"
+        Me.PowerButton6.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.Custom
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox1.Location = New System.Drawing.Point(264, 352)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(88, 0)
+        Me.GroupBox1.TabIndex = 439
+        Me.GroupBox1.TabStop = False
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 2000
+        '
+        'FRM_Importacao_Produtos
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(166, Byte), CType(198, Byte), CType(239, Byte))
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(554, 80)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.PowerButton2)
+        Me.Controls.Add(Me.PowerButton6)
+        Me.Controls.Add(Me.PowerButton1)
+        Me.Controls.Add(Me.PbBarraRodape)
+        Me.Controls.Add(Me.PowerButton3)
+        Me.Controls.Add(Me.PanelControl1)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FRM_Importacao_Produtos"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Importação de Produtos e Composições"
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl1.ResumeLayout(False)
+        CType(Me.pbControl3.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCalcEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemLookUpEdit2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AxActiveZip1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

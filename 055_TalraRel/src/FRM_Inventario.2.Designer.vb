@@ -1,0 +1,4 @@
+Partial Class FRM_Inventario
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

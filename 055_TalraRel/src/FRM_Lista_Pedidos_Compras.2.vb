@@ -1,0 +1,18 @@
+Option Strict Off
+Option Explicit On 
+
+Imports SegurancaMisterChef.ClasseLogin
+Imports ClassesMisterChefNet.ClassePedidosCompras
+Imports ClassesMisterChefNet.ClasseItemPedidosCompras
+Imports ClassesMisterChefNet.ClasseMovRealizadosPedidosCompras
+Imports ClassesMisterChefNet.ClasseFornecedorEspecializadoProdutos
+Imports ClassesMisterChefNet.ClasseRelatorio
+Imports ClassesMisterChefNet.ClasseRelatorio.Relatorio_Pedidos_Compras
+
+Partial Public Class FRM_Lista_Pedidos_Compras
+    Inherits DevExpress.XtraEditors.XtraForm
+#Region "Inicializacao Componentes"
+
+#End Region
+
+End Class

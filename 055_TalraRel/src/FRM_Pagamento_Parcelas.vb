@@ -1,0 +1,6 @@
+Imports Controles
+
+Partial Public Class FRM_Pagamento_Parcelas
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class FRM_Procura_Cartoes_Portaria
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtPagos As Controles.TextoNumerico
+    Friend WithEvents lblHomensSC As System.Windows.Forms.Label
+    Friend WithEvents txtHomensSC As Controles.TextoNumerico
+    Friend WithEvents lblHomens As System.Windows.Forms.Label
+    Friend WithEvents txtHomens As Controles.TextoNumerico
+    Friend WithEvents lblMulheresSC As System.Windows.Forms.Label
+    Friend WithEvents txtMulheresSC As Controles.TextoNumerico
+    Friend WithEvents lblMulheres As System.Windows.Forms.Label
+    Friend WithEvents txtMulheres As Controles.TextoNumerico
+    Friend WithEvents lblTotal As System.Windows.Forms.Label
+    Friend WithEvents PbMenuMudarConsumacao As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuLimite As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuMudarSexo As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuGerarCartoes As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuProcurarCartoesPagos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents lblFiltrar As Stimulsoft.Controls.StiButton
+    Friend WithEvents ColunaBloqueado As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents btTodos As Stimulsoft.Controls.StiButton
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemTextEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents Timer1 As System.Timers.Timer
+    Friend WithEvents Col_CartaoPg As DevExpress.XtraGrid.Columns.GridColumn
+    Protected WithEvents Col_NomePg As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_RGPg As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_TelefonePg As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_CaixaPg As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_DataHoraPg As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents txtTotalCartoes As Controles.TextoNumerico
+    Friend WithEvents Col_HoraEntrada As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col_LjCliente As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PbMenuCartaoPrePago As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuLancaCredito As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuConsultaSaldo As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtSubtotal As System.Windows.Forms.Label
+    Friend WithEvents txtDesconto As System.Windows.Forms.Label
+    Friend WithEvents txtServico As System.Windows.Forms.Label
+    Friend WithEvents txtNumeroItens As System.Windows.Forms.Label
+    Friend WithEvents txtTotal As System.Windows.Forms.Label
+    Friend WithEvents txtTaxaEntrega As System.Windows.Forms.Label
+    Friend WithEvents progressBarControl3 As DevExpress.XtraEditors.ProgressBarControl
+    Friend WithEvents GbAguarde As System.Windows.Forms.GroupBox
+    Friend WithEvents PbMenuAbaterProdutoCartao As Pelvatra.PowerTouch.PowerButtonMenuItem
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class FRM_RelatorioComposicoes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

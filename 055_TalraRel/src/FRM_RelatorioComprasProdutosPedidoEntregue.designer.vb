@@ -1,0 +1,35 @@
+Imports DevExpress.XtraGrid.Columns
+Imports Stimulsoft.Controls
+
+Partial Public Class FRM_RelatorioComprasProdutosPedidoEntregue
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents ColDataEntrega As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColUn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColPreco As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColLoja As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PowerButton2 As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuImprime As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExporta As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaExcel As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaHTML As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaTXT As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents ColNF As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColCST As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColCFOP As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColValorIPI As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColTotal As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColTributoICMS As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColBaseICMS As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColValorICMS As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColBaseICMSST As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColValorICMSST As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ChkDetalhado As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ColValorDesconto As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColValorAcrescimo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColValorFrete As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColValorSeguro As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColPlano1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColPlano2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColAliquotaCMS As DevExpress.XtraGrid.Columns.GridColumn
+End Class

@@ -1,0 +1,55 @@
+Partial Class FRM_RelatorioConsumoClientes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemImageComboBox3 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ColQuantidade As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColValor As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents txtDataInicio As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtDataFim As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents PbAguarde As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents ColCliente As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColData As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColLoja As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColTipo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridControl3 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView7 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents ColCodigoClienteVisita As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColDataVisita As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColCupomVisita As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColValorVisita As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemCalcEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents RepositoryItemLookUpEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents GridView8 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents ColValorConsumo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColVisitas As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColPontos As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtValorConsumo As Controles.TextoNumerico
+    Friend WithEvents ColLojaCupons As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtCodigo As Controles.TextoNumerico
+    Friend WithEvents txtNomeProduto As Controles.TextoNumerico
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ColTelefone As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents chkBairro As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ColBairro As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PowerButton2 As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuExporta As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaExcel As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaHTML As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaTXT As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuImprime As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaExcelValor As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaExcelProduto As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaHTMLValor As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaHTMLProduto As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaTXTValor As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaTXTProduto As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuImprimeValor As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuImprimeProduto As Pelvatra.PowerTouch.PowerButtonMenuItem
+End Class

@@ -1,0 +1,1361 @@
+Partial Class FRM_RelatorioEstoqueGeral
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'OBSERVAÇÃO: o procedimento a seguir é exigido pelo Criador de Windows Forms
+    'Pode ser modificado usando o Criador de Windows Forms.  
+    'Não o modifique usando o editor de códigos.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(FRM_RelatorioEstoqueGeral))
+        Me.PbBarraRodape = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButton1 = New Pelvatra.PowerTouch.PowerButton
+        Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.GridControl1 = New DevExpress.XtraGrid.GridControl
+        Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.ColGrupo = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColSubgrupo = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColCodigo = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColProduto = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColQuantidade = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColPrecoVenda = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColPrecoCompra = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColFornecedor = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColUnidade = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColQtdeMinima = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColUnidadeCompra = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColDividido = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColQtdeCompra = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ColValor = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.RepositoryItemCalcEdit2 = New DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+        Me.RepositoryItemLookUpEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+        Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.PowerButton6 = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButton7 = New Pelvatra.PowerTouch.PowerButton
+        Me.PbMenuFim = New Pelvatra.PowerTouch.PowerButton
+        Me.StiOutlookBarInfosProdutos = New Stimulsoft.Controls.StiOutlookBar
+        Me.OutlookPanelLojas = New Stimulsoft.Controls.StiOutlookPanel
+        Me.chkMarcado = New Stimulsoft.Controls.StiCheckBox
+        Me.GridControlLojas = New DevExpress.XtraGrid.GridControl
+        Me.GridView5 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.GridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn3 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn4 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn5 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn6 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.RepositoryItemImageComboBox3 = New DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+        Me.GridView6 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.OutlookPanelPeriodo = New Stimulsoft.Controls.StiOutlookPanel
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.chkEstoqueMaiorZero = New DevExpress.XtraEditors.CheckEdit
+        Me.chkInventario = New DevExpress.XtraEditors.CheckEdit
+        Me.ChkPreco = New DevExpress.XtraEditors.CheckEdit
+        Me.ChkProcessados = New DevExpress.XtraEditors.CheckEdit
+        Me.btFiltrar = New Stimulsoft.Controls.StiButton
+        Me.ChkInsumos = New DevExpress.XtraEditors.CheckEdit
+        Me.ChkFornecedor = New DevExpress.XtraEditors.CheckEdit
+        Me.PbAguarde = New Pelvatra.PowerTouch.PowerButton
+        Me.PowerButton2 = New Pelvatra.PowerTouch.PowerButton
+        Me.PbMenuImprime = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PbMenuExporta = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PbMenuExportaExcel = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PbMenuExportaHTML = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        Me.PbMenuExportaTXT = New Pelvatra.PowerTouch.PowerButtonMenuItem
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl1.SuspendLayout()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCalcEdit2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.StiOutlookBarInfosProdutos.SuspendLayout()
+        Me.OutlookPanelLojas.SuspendLayout()
+        CType(Me.GridControlLojas, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemImageComboBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView6, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.OutlookPanelPeriodo.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        CType(Me.chkEstoqueMaiorZero.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkInventario.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ChkPreco.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ChkProcessados.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ChkInsumos.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ChkFornecedor.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        'PbBarraRodape
+        Me.PbBarraRodape.Active = False
+        Me.PbBarraRodape.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PbBarraRodape.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdXPScheme
+        Me.PbBarraRodape.BackColor = System.Drawing.SystemColors.Control
+        Me.PbBarraRodape.BorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PbBarraRodape.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdBorderNone
+        Me.PbBarraRodape.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PbBarraRodape.DisabledGradient = True
+        Me.PbBarraRodape.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PbBarraRodape.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PbBarraRodape.DownBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PbBarraRodape.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PbBarraRodape.DownGradient = True
+        Me.PbBarraRodape.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(218, Byte), Integer), CType(CType(124, Byte), Integer))
+        Me.PbBarraRodape.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(8, Byte), Integer))
+        Me.PbBarraRodape.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdVertical
+        Me.PbBarraRodape.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PbBarraRodape.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.PbBarraRodape.ForeColor = System.Drawing.Color.Navy
+        Me.PbBarraRodape.Gradient = True
+        Me.PbBarraRodape.GradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PbBarraRodape.GradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PbBarraRodape.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PbBarraRodape.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdBrighter
+        Me.PbBarraRodape.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdScaleOut
+        Me.PbBarraRodape.ImageMargins = "3;0;0;0"
+        Me.PbBarraRodape.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PbBarraRodape.Location = New System.Drawing.Point(0, 715)
+        Me.PbBarraRodape.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PbBarraRodape.MenuForeColor = System.Drawing.Color.Navy
+        Me.PbBarraRodape.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PbBarraRodape.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PbBarraRodape.MouseInGradient = True
+        Me.PbBarraRodape.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.PbBarraRodape.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.PbBarraRodape.Name = "PbBarraRodape"
+        Me.PbBarraRodape.ShowDefaultBorder = False
+        Me.PbBarraRodape.ShowMenuButtonTriangle = False
+        Me.PbBarraRodape.Size = New System.Drawing.Size(1024, 19)
+        Me.PbBarraRodape.TabIndex = 5
+        Me.PbBarraRodape.TabStop = False
+        Me.PbBarraRodape.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PbBarraRodape.TextMargins = "2;0;0;0"
+        Me.PbBarraRodape.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdXPBlue
+        'PowerButton1
+        Me.PowerButton1.Active = False
+        Me.PowerButton1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PowerButton1.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdXPScheme
+        Me.PowerButton1.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButton1.BorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PowerButton1.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdBorderNone
+        Me.PowerButton1.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PowerButton1.DisabledGradient = True
+        Me.PowerButton1.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton1.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton1.DownBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButton1.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton1.DownGradient = True
+        Me.PowerButton1.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(218, Byte), Integer), CType(CType(124, Byte), Integer))
+        Me.PowerButton1.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(8, Byte), Integer))
+        Me.PowerButton1.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdVertical
+        Me.PowerButton1.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PowerButton1.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton1.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButton1.Gradient = True
+        Me.PowerButton1.GradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton1.GradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton1.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton1.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdBrighter
+        Me.PowerButton1.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdScaleOut
+        Me.PowerButton1.ImageMargins = "3;0;0;0"
+        Me.PowerButton1.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButton1.Location = New System.Drawing.Point(0, -24)
+        Me.PowerButton1.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton1.MenuForeColor = System.Drawing.Color.Navy
+        Me.PowerButton1.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButton1.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButton1.MouseInGradient = True
+        Me.PowerButton1.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.PowerButton1.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.PowerButton1.Name = "PowerButton1"
+        Me.PowerButton1.ShowDefaultBorder = False
+        Me.PowerButton1.ShowMenuButtonTriangle = False
+        Me.PowerButton1.Size = New System.Drawing.Size(1024, 24)
+        Me.PowerButton1.TabIndex = 0
+        Me.PowerButton1.TabStop = False
+        Me.PowerButton1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton1.TextMargins = "2;0;0;0"
+        Me.PowerButton1.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdXPBlue
+        'PanelControl1
+        Me.PanelControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PanelControl1.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.PanelControl1.Appearance.Options.UseBackColor = True
+        Me.PanelControl1.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.PanelControl1.Controls.Add(Me.PictureBox1)
+        Me.PanelControl1.Controls.Add(Me.GridControl1)
+        Me.PanelControl1.Location = New System.Drawing.Point(8, 38)
+        Me.PanelControl1.Name = "PanelControl1"
+        Me.PanelControl1.Size = New System.Drawing.Size(721, 644)
+        Me.PanelControl1.TabIndex = 0
+        Me.PanelControl1.TabStop = True
+        Me.PanelControl1.Text = "PanelControl1"
+        'PictureBox1
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(72, 160)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(304, 48)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox1.TabIndex = 445
+        Me.PictureBox1.TabStop = False
+        Me.PictureBox1.Visible = False
+        'GridControl1
+        Me.GridControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GridControl1.EmbeddedNavigator.Name = ""
+        Me.GridControl1.Location = New System.Drawing.Point(9, 8)
+        Me.GridControl1.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControl1.MainView = Me.GridView2
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCalcEdit2, Me.RepositoryItemLookUpEdit1})
+        Me.GridControl1.Size = New System.Drawing.Size(703, 628)
+        Me.GridControl1.TabIndex = 50
+        Me.GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView2, Me.GridView3})
+        'GridView2
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(154, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView2.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView2.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView2.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView2.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(59, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(156, Byte), Integer))
+        Me.GridView2.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseFont = True
+        Me.GridView2.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView2.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView2.Appearance.FocusedRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseFont = True
+        Me.GridView2.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.FooterPanel.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseFont = True
+        Me.GridView2.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupButton.Font = New System.Drawing.Font("Arial", 7.0!)
+        Me.GridView2.Appearance.GroupButton.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupButton.Options.UseFont = True
+        Me.GridView2.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupFooter.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseFont = True
+        Me.GridView2.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.GroupPanel.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseFont = True
+        Me.GridView2.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView2.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.GroupRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView2.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView2.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView2.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView2.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView2.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView2.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.OddRow.Options.UseFont = True
+        Me.GridView2.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView2.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(88, Byte), Integer), CType(CType(129, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView2.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView2.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView2.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.Row.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.GridView2.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView2.Appearance.Row.Options.UseBackColor = True
+        Me.GridView2.Appearance.Row.Options.UseFont = True
+        Me.GridView2.Appearance.Row.Options.UseForeColor = True
+        Me.GridView2.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(69, Byte), Integer), CType(CType(126, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.GridView2.Appearance.SelectedRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseFont = True
+        Me.GridView2.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView2.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView2.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.GridView2.AppearancePrint.EvenRow.Font = New System.Drawing.Font("Arial", 6.75!)
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.EvenRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.EvenRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.AppearancePrint.FilterPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.FilterPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.FooterPanel.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.FooterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.FooterPanel.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.FooterPanel.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView2.AppearancePrint.GroupFooter.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupFooter.Font = New System.Drawing.Font("Arial", 9.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.GridView2.AppearancePrint.GroupFooter.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseFont = True
+        Me.GridView2.AppearancePrint.GroupFooter.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.GroupFooter.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridView2.AppearancePrint.GroupFooter.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridView2.AppearancePrint.GroupRow.BackColor = System.Drawing.Color.LightGray
+        Me.GridView2.AppearancePrint.GroupRow.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupRow.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.GroupRow.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.GroupRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.GroupRow.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridView2.AppearancePrint.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.GridView2.AppearancePrint.HeaderPanel.BackColor2 = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.HeaderPanel.BorderColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView2.AppearancePrint.HeaderPanel.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Lines.BackColor = System.Drawing.Color.Gray
+        Me.GridView2.AppearancePrint.Lines.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Lines.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.Lines.Options.UseFont = True
+        Me.GridView2.AppearancePrint.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView2.AppearancePrint.OddRow.Font = New System.Drawing.Font("Arial", 6.75!)
+        Me.GridView2.AppearancePrint.OddRow.Options.UseBackColor = True
+        Me.GridView2.AppearancePrint.OddRow.Options.UseFont = True
+        Me.GridView2.AppearancePrint.OddRow.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.OddRow.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.AppearancePrint.Preview.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Preview.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Row.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView2.AppearancePrint.Row.Options.UseFont = True
+        Me.GridView2.AppearancePrint.Row.Options.UseTextOptions = True
+        Me.GridView2.AppearancePrint.Row.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+        Me.GridView2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.GridView2.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.ColGrupo, Me.ColSubgrupo, Me.ColCodigo, Me.ColProduto, Me.ColQuantidade, Me.ColPrecoVenda, Me.ColPrecoCompra, Me.ColFornecedor, Me.ColUnidade, Me.ColQtdeMinima, Me.ColUnidadeCompra, Me.ColDividido, Me.ColQtdeCompra, Me.ColValor})
+        Me.GridView2.CustomizationFormBounds = New System.Drawing.Rectangle(806, 491, 208, 154)
+        Me.GridView2.GridControl = Me.GridControl1
+        Me.GridView2.GroupCount = 3
+        Me.GridView2.GroupRowHeight = 0
+        Me.GridView2.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantidade Estoque", Me.ColQuantidade, "{0:n3}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor", Me.ColValor, "{0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantidade Compra", Me.ColQtdeCompra, "{0:n3}")})
+        Me.GridView2.Name = "GridView2"
+        Me.GridView2.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView2.OptionsNavigation.UseTabKey = False
+        Me.GridView2.OptionsPrint.PrintDetails = True
+        Me.GridView2.OptionsPrint.PrintFilterInfo = True
+        Me.GridView2.OptionsPrint.PrintPreview = True
+        Me.GridView2.OptionsPrint.PrintVertLines = False
+        Me.GridView2.OptionsPrint.UsePrintStyles = True
+        Me.GridView2.OptionsView.ColumnAutoWidth = False
+        Me.GridView2.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView2.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView2.OptionsView.ShowAutoFilterRow = True
+        Me.GridView2.OptionsView.ShowFooter = True
+        Me.GridView2.OptionsView.ShowHorzLines = False
+        Me.GridView2.OptionsView.ShowIndicator = False
+        Me.GridView2.PaintStyleName = "MixedXP"
+        Me.GridView2.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColFornecedor, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColGrupo, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColSubgrupo, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.ColCodigo, DevExpress.Data.ColumnSortOrder.Ascending)})
+        'ColGrupo
+        Me.ColGrupo.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColGrupo.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColGrupo.AppearanceCell.Options.UseFont = True
+        Me.ColGrupo.AppearanceCell.Options.UseForeColor = True
+        Me.ColGrupo.AppearanceCell.Options.UseTextOptions = True
+        Me.ColGrupo.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColGrupo.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColGrupo.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColGrupo.Caption = "Grupo"
+        Me.ColGrupo.FieldName = "Grupo"
+        Me.ColGrupo.Name = "ColGrupo"
+        Me.ColGrupo.OptionsColumn.AllowEdit = False
+        Me.ColGrupo.OptionsColumn.AllowFocus = False
+        Me.ColGrupo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColGrupo.OptionsColumn.ReadOnly = True
+        Me.ColGrupo.Width = 181
+        'ColSubgrupo
+        Me.ColSubgrupo.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColSubgrupo.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColSubgrupo.AppearanceCell.Options.UseFont = True
+        Me.ColSubgrupo.AppearanceCell.Options.UseForeColor = True
+        Me.ColSubgrupo.AppearanceCell.Options.UseTextOptions = True
+        Me.ColSubgrupo.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColSubgrupo.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColSubgrupo.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColSubgrupo.Caption = "Subgrupo"
+        Me.ColSubgrupo.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColSubgrupo.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColSubgrupo.FieldName = "Subgrupo"
+        Me.ColSubgrupo.Name = "ColSubgrupo"
+        Me.ColSubgrupo.OptionsColumn.AllowEdit = False
+        Me.ColSubgrupo.OptionsColumn.AllowFocus = False
+        Me.ColSubgrupo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColSubgrupo.OptionsColumn.ReadOnly = True
+        Me.ColSubgrupo.Visible = True
+        Me.ColSubgrupo.VisibleIndex = 2
+        Me.ColSubgrupo.Width = 138
+        'ColCodigo
+        Me.ColCodigo.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColCodigo.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColCodigo.AppearanceCell.Options.UseFont = True
+        Me.ColCodigo.AppearanceCell.Options.UseForeColor = True
+        Me.ColCodigo.AppearanceCell.Options.UseTextOptions = True
+        Me.ColCodigo.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCodigo.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColCodigo.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColCodigo.Caption = "Código"
+        Me.ColCodigo.FieldName = "Código Produto"
+        Me.ColCodigo.Name = "ColCodigo"
+        Me.ColCodigo.OptionsColumn.AllowEdit = False
+        Me.ColCodigo.OptionsColumn.AllowFocus = False
+        Me.ColCodigo.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColCodigo.OptionsColumn.ReadOnly = True
+        Me.ColCodigo.SummaryItem.DisplayFormat = "Itens: {0:n0}"
+        Me.ColCodigo.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Count
+        Me.ColCodigo.Visible = True
+        Me.ColCodigo.VisibleIndex = 0
+        Me.ColCodigo.Width = 80
+        'ColProduto
+        Me.ColProduto.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColProduto.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColProduto.AppearanceCell.Options.UseFont = True
+        Me.ColProduto.AppearanceCell.Options.UseForeColor = True
+        Me.ColProduto.AppearanceCell.Options.UseTextOptions = True
+        Me.ColProduto.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColProduto.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColProduto.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.ColProduto.Caption = "Produto"
+        Me.ColProduto.FieldName = "Nome Produto"
+        Me.ColProduto.Name = "ColProduto"
+        Me.ColProduto.OptionsColumn.AllowEdit = False
+        Me.ColProduto.OptionsColumn.AllowFocus = False
+        Me.ColProduto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColProduto.OptionsColumn.ReadOnly = True
+        Me.ColProduto.Visible = True
+        Me.ColProduto.VisibleIndex = 1
+        Me.ColProduto.Width = 212
+        'ColQuantidade
+        Me.ColQuantidade.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColQuantidade.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColQuantidade.AppearanceCell.Options.UseFont = True
+        Me.ColQuantidade.AppearanceCell.Options.UseForeColor = True
+        Me.ColQuantidade.AppearanceCell.Options.UseTextOptions = True
+        Me.ColQuantidade.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColQuantidade.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColQuantidade.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColQuantidade.Caption = "Qtde"
+        Me.ColQuantidade.DisplayFormat.FormatString = "{0:n3}"
+        Me.ColQuantidade.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColQuantidade.FieldName = "Quantidade Estoque"
+        Me.ColQuantidade.Name = "ColQuantidade"
+        Me.ColQuantidade.OptionsColumn.AllowEdit = False
+        Me.ColQuantidade.OptionsColumn.AllowFocus = False
+        Me.ColQuantidade.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColQuantidade.OptionsColumn.ReadOnly = True
+        Me.ColQuantidade.SummaryItem.DisplayFormat = "{0:n3}"
+        Me.ColQuantidade.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Me.ColQuantidade.Visible = True
+        Me.ColQuantidade.VisibleIndex = 2
+        Me.ColQuantidade.Width = 86
+        'ColPrecoVenda
+        Me.ColPrecoVenda.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColPrecoVenda.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColPrecoVenda.AppearanceCell.Options.UseFont = True
+        Me.ColPrecoVenda.AppearanceCell.Options.UseForeColor = True
+        Me.ColPrecoVenda.AppearanceCell.Options.UseTextOptions = True
+        Me.ColPrecoVenda.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColPrecoVenda.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColPrecoVenda.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColPrecoVenda.Caption = "Preço Venda"
+        Me.ColPrecoVenda.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColPrecoVenda.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColPrecoVenda.FieldName = "Preço Venda"
+        Me.ColPrecoVenda.Name = "ColPrecoVenda"
+        Me.ColPrecoVenda.OptionsColumn.AllowEdit = False
+        Me.ColPrecoVenda.OptionsColumn.AllowFocus = False
+        Me.ColPrecoVenda.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPrecoVenda.OptionsColumn.ReadOnly = True
+        Me.ColPrecoVenda.Visible = True
+        Me.ColPrecoVenda.VisibleIndex = 4
+        Me.ColPrecoVenda.Width = 93
+        'ColPrecoCompra
+        Me.ColPrecoCompra.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColPrecoCompra.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColPrecoCompra.AppearanceCell.Options.UseFont = True
+        Me.ColPrecoCompra.AppearanceCell.Options.UseForeColor = True
+        Me.ColPrecoCompra.AppearanceCell.Options.UseTextOptions = True
+        Me.ColPrecoCompra.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColPrecoCompra.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColPrecoCompra.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColPrecoCompra.Caption = "Preço Compra"
+        Me.ColPrecoCompra.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColPrecoCompra.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColPrecoCompra.FieldName = "Preço Compra"
+        Me.ColPrecoCompra.Name = "ColPrecoCompra"
+        Me.ColPrecoCompra.OptionsColumn.AllowEdit = False
+        Me.ColPrecoCompra.OptionsColumn.AllowFocus = False
+        Me.ColPrecoCompra.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColPrecoCompra.OptionsColumn.ReadOnly = True
+        Me.ColPrecoCompra.Visible = True
+        Me.ColPrecoCompra.VisibleIndex = 8
+        Me.ColPrecoCompra.Width = 99
+        'ColFornecedor
+        Me.ColFornecedor.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColFornecedor.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColFornecedor.AppearanceCell.Options.UseFont = True
+        Me.ColFornecedor.AppearanceCell.Options.UseForeColor = True
+        Me.ColFornecedor.Caption = "Fornecedor"
+        Me.ColFornecedor.FieldName = "Fornecedor"
+        Me.ColFornecedor.Name = "ColFornecedor"
+        Me.ColFornecedor.OptionsColumn.AllowEdit = False
+        Me.ColFornecedor.OptionsColumn.AllowFocus = False
+        Me.ColFornecedor.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColFornecedor.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.ColFornecedor.OptionsColumn.ReadOnly = True
+        'ColUnidade
+        Me.ColUnidade.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColUnidade.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColUnidade.AppearanceCell.Options.UseFont = True
+        Me.ColUnidade.AppearanceCell.Options.UseForeColor = True
+        Me.ColUnidade.Caption = "Un"
+        Me.ColUnidade.FieldName = "Unidade"
+        Me.ColUnidade.Name = "ColUnidade"
+        Me.ColUnidade.OptionsColumn.AllowEdit = False
+        Me.ColUnidade.OptionsColumn.AllowFocus = False
+        Me.ColUnidade.OptionsColumn.ReadOnly = True
+        Me.ColUnidade.Visible = True
+        Me.ColUnidade.VisibleIndex = 3
+        Me.ColUnidade.Width = 49
+        'ColQtdeMinima
+        Me.ColQtdeMinima.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColQtdeMinima.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColQtdeMinima.AppearanceCell.Options.UseFont = True
+        Me.ColQtdeMinima.AppearanceCell.Options.UseForeColor = True
+        Me.ColQtdeMinima.AppearanceCell.Options.UseTextOptions = True
+        Me.ColQtdeMinima.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColQtdeMinima.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColQtdeMinima.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColQtdeMinima.Caption = "Mínimo"
+        Me.ColQtdeMinima.DisplayFormat.FormatString = "{0:n3}"
+        Me.ColQtdeMinima.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColQtdeMinima.FieldName = "Quantidade Mínima"
+        Me.ColQtdeMinima.Name = "ColQtdeMinima"
+        Me.ColQtdeMinima.OptionsColumn.AllowEdit = False
+        Me.ColQtdeMinima.OptionsColumn.AllowFocus = False
+        Me.ColQtdeMinima.OptionsColumn.ReadOnly = True
+        Me.ColQtdeMinima.Visible = True
+        Me.ColQtdeMinima.VisibleIndex = 9
+        Me.ColQtdeMinima.Width = 66
+        'ColUnidadeCompra
+        Me.ColUnidadeCompra.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColUnidadeCompra.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColUnidadeCompra.AppearanceCell.Options.UseFont = True
+        Me.ColUnidadeCompra.AppearanceCell.Options.UseForeColor = True
+        Me.ColUnidadeCompra.Caption = "Un Compra"
+        Me.ColUnidadeCompra.FieldName = "Unidade Compra"
+        Me.ColUnidadeCompra.Name = "ColUnidadeCompra"
+        Me.ColUnidadeCompra.OptionsColumn.AllowEdit = False
+        Me.ColUnidadeCompra.OptionsColumn.AllowFocus = False
+        Me.ColUnidadeCompra.OptionsColumn.ReadOnly = True
+        Me.ColUnidadeCompra.Visible = True
+        Me.ColUnidadeCompra.VisibleIndex = 7
+        Me.ColUnidadeCompra.Width = 83
+        'ColDividido
+        Me.ColDividido.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColDividido.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColDividido.AppearanceCell.Options.UseFont = True
+        Me.ColDividido.AppearanceCell.Options.UseForeColor = True
+        Me.ColDividido.Caption = "Fator"
+        Me.ColDividido.FieldName = "Dividido por"
+        Me.ColDividido.Name = "ColDividido"
+        Me.ColDividido.OptionsColumn.AllowEdit = False
+        Me.ColDividido.OptionsColumn.AllowFocus = False
+        Me.ColDividido.OptionsColumn.ReadOnly = True
+        Me.ColDividido.Visible = True
+        Me.ColDividido.VisibleIndex = 5
+        Me.ColDividido.Width = 61
+        'ColQtdeCompra
+        Me.ColQtdeCompra.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColQtdeCompra.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColQtdeCompra.AppearanceCell.Options.UseFont = True
+        Me.ColQtdeCompra.AppearanceCell.Options.UseForeColor = True
+        Me.ColQtdeCompra.AppearanceCell.Options.UseTextOptions = True
+        Me.ColQtdeCompra.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColQtdeCompra.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColQtdeCompra.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColQtdeCompra.Caption = "Qtde Compra"
+        Me.ColQtdeCompra.DisplayFormat.FormatString = "{0:n3}"
+        Me.ColQtdeCompra.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColQtdeCompra.FieldName = "Quantidade Compra"
+        Me.ColQtdeCompra.Name = "ColQtdeCompra"
+        Me.ColQtdeCompra.OptionsColumn.AllowEdit = False
+        Me.ColQtdeCompra.OptionsColumn.AllowFocus = False
+        Me.ColQtdeCompra.OptionsColumn.ReadOnly = True
+        Me.ColQtdeCompra.SummaryItem.DisplayFormat = "{0:n3}"
+        Me.ColQtdeCompra.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Me.ColQtdeCompra.Visible = True
+        Me.ColQtdeCompra.VisibleIndex = 6
+        Me.ColQtdeCompra.Width = 90
+        'ColValor
+        Me.ColValor.AppearanceCell.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.ColValor.AppearanceCell.ForeColor = System.Drawing.Color.Navy
+        Me.ColValor.AppearanceCell.Options.UseFont = True
+        Me.ColValor.AppearanceCell.Options.UseForeColor = True
+        Me.ColValor.AppearanceCell.Options.UseTextOptions = True
+        Me.ColValor.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColValor.AppearanceHeader.Options.UseTextOptions = True
+        Me.ColValor.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.ColValor.Caption = "Valor Estoque"
+        Me.ColValor.DisplayFormat.FormatString = "{0:n2}"
+        Me.ColValor.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColValor.FieldName = "Valor"
+        Me.ColValor.Name = "ColValor"
+        Me.ColValor.OptionsColumn.AllowEdit = False
+        Me.ColValor.OptionsColumn.AllowFocus = False
+        Me.ColValor.OptionsColumn.ReadOnly = True
+        Me.ColValor.SummaryItem.DisplayFormat = "{0:n2}"
+        Me.ColValor.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Me.ColValor.Visible = True
+        Me.ColValor.VisibleIndex = 10
+        Me.ColValor.Width = 95
+        'RepositoryItemCalcEdit2
+        Me.RepositoryItemCalcEdit2.AutoHeight = False
+        Me.RepositoryItemCalcEdit2.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemCalcEdit2.Name = "RepositoryItemCalcEdit2"
+        'RepositoryItemLookUpEdit1
+        Me.RepositoryItemLookUpEdit1.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.RepositoryItemLookUpEdit1.Appearance.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.Appearance.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.Appearance.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDown.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceDropDownHeader.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.ForeColor = System.Drawing.Color.Navy
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Options.UseFont = True
+        Me.RepositoryItemLookUpEdit1.AppearanceFocused.Options.UseForeColor = True
+        Me.RepositoryItemLookUpEdit1.AutoHeight = False
+        Me.RepositoryItemLookUpEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemLookUpEdit1.CaseSensitiveSearch = True
+        Me.RepositoryItemLookUpEdit1.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.RepositoryItemLookUpEdit1.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Código Conta", "Código", 10, DevExpress.Utils.FormatType.None, "", False, DevExpress.Utils.HorzAlignment.[Default], DevExpress.Data.ColumnSortOrder.None), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Nome Conta", "Conta", 25, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.[Default], DevExpress.Data.ColumnSortOrder.Ascending)})
+        Me.RepositoryItemLookUpEdit1.Name = "RepositoryItemLookUpEdit1"
+        Me.RepositoryItemLookUpEdit1.NullText = ""
+        Me.RepositoryItemLookUpEdit1.PopupBorderStyle = DevExpress.XtraEditors.Controls.PopupBorderStyles.Simple
+        Me.RepositoryItemLookUpEdit1.ValidateOnEnterKey = True
+        'GridView3
+        Me.GridView3.GridControl = Me.GridControl1
+        Me.GridView3.Name = "GridView3"
+        'PowerButton6
+        Me.PowerButton6.Active = False
+        Me.PowerButton6.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PowerButton6.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdXPScheme
+        Me.PowerButton6.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButton6.BorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PowerButton6.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdBorderNone
+        Me.PowerButton6.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButton6.DisabledGradient = True
+        Me.PowerButton6.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton6.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton6.DownBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButton6.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton6.DownGradient = True
+        Me.PowerButton6.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(218, Byte), Integer), CType(CType(124, Byte), Integer))
+        Me.PowerButton6.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(8, Byte), Integer))
+        Me.PowerButton6.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdVertical
+        Me.PowerButton6.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PowerButton6.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButton6.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButton6.Gradient = True
+        Me.PowerButton6.GradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton6.GradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton6.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton6.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdBrighter
+        Me.PowerButton6.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdScaleOut
+        Me.PowerButton6.ImageMargins = "3;0;0;0"
+        Me.PowerButton6.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButton6.Location = New System.Drawing.Point(0, 690)
+        Me.PowerButton6.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton6.MenuForeColor = System.Drawing.Color.Navy
+        Me.PowerButton6.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButton6.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButton6.MouseInGradient = True
+        Me.PowerButton6.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.PowerButton6.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.PowerButton6.Name = "PowerButton6"
+        Me.PowerButton6.ShowDefaultBorder = False
+        Me.PowerButton6.ShowMenuButtonTriangle = False
+        Me.PowerButton6.Size = New System.Drawing.Size(1024, 19)
+        Me.PowerButton6.TabIndex = 436
+        Me.PowerButton6.TabStop = False
+        Me.PowerButton6.Text = "  F2 - Imprime"
+        Me.PowerButton6.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton6.TextMargins = "0;0;0;0"
+        Me.PowerButton6.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdXPBlue
+        'PowerButton7
+        Me.PowerButton7.Active = False
+        Me.PowerButton7.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PowerButton7.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdXPScheme
+        Me.PowerButton7.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButton7.BorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PowerButton7.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdBorderNone
+        Me.PowerButton7.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PowerButton7.DisabledGradient = True
+        Me.PowerButton7.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton7.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton7.DisabledImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton7.DownBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButton7.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton7.DownGradient = True
+        Me.PowerButton7.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(218, Byte), Integer), CType(CType(124, Byte), Integer))
+        Me.PowerButton7.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(8, Byte), Integer))
+        Me.PowerButton7.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdVertical
+        Me.PowerButton7.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PowerButton7.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButton7.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButton7.Gradient = True
+        Me.PowerButton7.GradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton7.GradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton7.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton7.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdBrighter
+        Me.PowerButton7.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdScaleOut
+        Me.PowerButton7.ImageMargins = "3;0;0;0"
+        Me.PowerButton7.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButton7.Location = New System.Drawing.Point(0, 0)
+        Me.PowerButton7.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton7.MenuForeColor = System.Drawing.Color.Navy
+        Me.PowerButton7.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButton7.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButton7.MouseInGradient = True
+        Me.PowerButton7.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.PowerButton7.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.PowerButton7.Name = "PowerButton7"
+        Me.PowerButton7.ShowDefaultBorder = False
+        Me.PowerButton7.ShowMenuButtonTriangle = False
+        Me.PowerButton7.Size = New System.Drawing.Size(1024, 30)
+        Me.PowerButton7.TabIndex = 437
+        Me.PowerButton7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.PowerButton7.TextMargins = "0;0;10;0"
+        Me.PowerButton7.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdXPBlue
+        'PbMenuFim
+        Me.PbMenuFim.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdXPScheme
+        Me.PbMenuFim.BackColor = System.Drawing.SystemColors.Control
+        Me.PbMenuFim.BorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PbMenuFim.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdBorderNone
+        Me.PbMenuFim.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdDefault
+        Me.PbMenuFim.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PbMenuFim.DisabledGradient = True
+        Me.PbMenuFim.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PbMenuFim.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PbMenuFim.DisabledImage = CType(resources.GetObject("PbMenuFim.DisabledImage"), System.Drawing.Image)
+        Me.PbMenuFim.DisabledImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PbMenuFim.DownBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PbMenuFim.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PbMenuFim.DownGradient = True
+        Me.PbMenuFim.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(218, Byte), Integer), CType(CType(124, Byte), Integer))
+        Me.PbMenuFim.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(8, Byte), Integer))
+        Me.PbMenuFim.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdVertical
+        Me.PbMenuFim.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PbMenuFim.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PbMenuFim.ForeColor = System.Drawing.Color.Navy
+        Me.PbMenuFim.Gradient = True
+        Me.PbMenuFim.GradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PbMenuFim.GradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PbMenuFim.Image = CType(resources.GetObject("PbMenuFim.Image"), System.Drawing.Image)
+        Me.PbMenuFim.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PbMenuFim.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdBrighter
+        Me.PbMenuFim.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdScaleOut
+        Me.PbMenuFim.ImageMargins = "3;0;0;0"
+        Me.PbMenuFim.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PbMenuFim.Location = New System.Drawing.Point(128, 0)
+        Me.PbMenuFim.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PbMenuFim.MenuForeColor = System.Drawing.Color.Navy
+        Me.PbMenuFim.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PbMenuFim.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PbMenuFim.MouseInGradient = True
+        Me.PbMenuFim.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.PbMenuFim.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.PbMenuFim.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdDefault
+        Me.PbMenuFim.Name = "PbMenuFim"
+        Me.PbMenuFim.ShowDefaultBorder = False
+        Me.PbMenuFim.ShowMenuButtonTriangle = False
+        Me.PbMenuFim.Size = New System.Drawing.Size(66, 30)
+        Me.PbMenuFim.TabIndex = 438
+        Me.PbMenuFim.TabStop = False
+        Me.PbMenuFim.Text = "&Fim"
+        Me.PbMenuFim.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.PbMenuFim.TextMargins = "0;0;10;0"
+        Me.PbMenuFim.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdXPBlue
+        'StiOutlookBarInfosProdutos
+        Me.StiOutlookBarInfosProdutos.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.StiOutlookBarInfosProdutos.AutoScroll = True
+        Me.StiOutlookBarInfosProdutos.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.StiOutlookBarInfosProdutos.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.StiOutlookBarInfosProdutos.Controls.Add(Me.OutlookPanelLojas)
+        Me.StiOutlookBarInfosProdutos.Controls.Add(Me.OutlookPanelPeriodo)
+        Me.StiOutlookBarInfosProdutos.Location = New System.Drawing.Point(738, 38)
+        Me.StiOutlookBarInfosProdutos.Name = "StiOutlookBarInfosProdutos"
+        Me.StiOutlookBarInfosProdutos.Size = New System.Drawing.Size(272, 644)
+        Me.StiOutlookBarInfosProdutos.TabIndex = 441
+        'OutlookPanelLojas
+        Me.OutlookPanelLojas.Collapsed = True
+        Me.OutlookPanelLojas.Controls.Add(Me.chkMarcado)
+        Me.OutlookPanelLojas.Controls.Add(Me.GridControlLojas)
+        Me.OutlookPanelLojas.Dock = System.Windows.Forms.DockStyle.Top
+        Me.OutlookPanelLojas.Location = New System.Drawing.Point(0, 138)
+        Me.OutlookPanelLojas.Name = "OutlookPanelLojas"
+        Me.OutlookPanelLojas.Size = New System.Drawing.Size(270, 410)
+        Me.OutlookPanelLojas.TabIndex = 2
+        Me.OutlookPanelLojas.Text = "Lojas"
+        'chkMarcado
+        Me.chkMarcado.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me.chkMarcado.ForeColor = System.Drawing.Color.Navy
+        Me.chkMarcado.Image = Nothing
+        Me.chkMarcado.Location = New System.Drawing.Point(9, 27)
+        Me.chkMarcado.Name = "chkMarcado"
+        Me.chkMarcado.Size = New System.Drawing.Size(40, 16)
+        Me.chkMarcado.TabIndex = 27
+        Me.chkMarcado.Text = "[x]"
+        'GridControlLojas
+        Me.GridControlLojas.EmbeddedNavigator.Name = ""
+        Me.GridControlLojas.Location = New System.Drawing.Point(8, 48)
+        Me.GridControlLojas.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
+        Me.GridControlLojas.MainView = Me.GridView5
+        Me.GridControlLojas.Name = "GridControlLojas"
+        Me.GridControlLojas.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemImageComboBox3})
+        Me.GridControlLojas.Size = New System.Drawing.Size(254, 352)
+        Me.GridControlLojas.TabIndex = 1
+        Me.GridControlLojas.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView5, Me.GridView6})
+        'GridView5
+        Me.GridView5.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(154, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView5.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView5.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView5.Appearance.Empty.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView5.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.EvenRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.EvenRow.Options.UseFont = True
+        Me.GridView5.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView5.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(59, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(156, Byte), Integer))
+        Me.GridView5.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView5.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView5.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView5.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Black
+        Me.GridView5.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView5.Appearance.GroupPanel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView5.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridView5.Appearance.GroupRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView5.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView5.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView5.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView5.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView5.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView5.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView5.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.GridView5.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView5.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView5.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.GridView5.Appearance.OddRow.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.OddRow.Options.UseFont = True
+        Me.GridView5.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView5.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(88, Byte), Integer), CType(CType(129, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView5.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView5.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView5.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.Row.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridView5.Appearance.Row.ForeColor = System.Drawing.Color.Navy
+        Me.GridView5.Appearance.Row.Options.UseBackColor = True
+        Me.GridView5.Appearance.Row.Options.UseFont = True
+        Me.GridView5.Appearance.Row.Options.UseForeColor = True
+        Me.GridView5.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView5.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(69, Byte), Integer), CType(CType(126, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.GridView5.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView5.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView5.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView5.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView5.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView5.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.GridView5.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn2, Me.GridColumn3, Me.GridColumn4, Me.GridColumn5, Me.GridColumn6})
+        Me.GridView5.CustomizationFormBounds = New System.Drawing.Rectangle(592, 337, 208, 154)
+        Me.GridView5.GridControl = Me.GridControlLojas
+        Me.GridView5.GroupCount = 2
+        Me.GridView5.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.Hidden
+        Me.GridView5.GroupPanelText = "Arraste a coluna para agrupar"
+        Me.GridView5.GroupRowHeight = 0
+        Me.GridView5.Name = "GridView5"
+        Me.GridView5.OptionsBehavior.AllowIncrementalSearch = True
+        Me.GridView5.OptionsMenu.EnableGroupPanelMenu = False
+        Me.GridView5.OptionsNavigation.UseTabKey = False
+        Me.GridView5.OptionsPrint.PrintDetails = True
+        Me.GridView5.OptionsPrint.PrintFilterInfo = True
+        Me.GridView5.OptionsPrint.PrintPreview = True
+        Me.GridView5.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView5.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView5.OptionsView.ShowHorzLines = False
+        Me.GridView5.OptionsView.ShowIndicator = False
+        Me.GridView5.PaintStyleName = "Style3D"
+        Me.GridView5.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn6, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn5, DevExpress.Data.ColumnSortOrder.Ascending)})
+        'GridColumn2
+        Me.GridColumn2.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn2.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn2.Caption = "[x]"
+        Me.GridColumn2.FieldName = "Marcar"
+        Me.GridColumn2.Name = "GridColumn2"
+        Me.GridColumn2.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn2.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn2.Visible = True
+        Me.GridColumn2.VisibleIndex = 0
+        Me.GridColumn2.Width = 105
+        'GridColumn3
+        Me.GridColumn3.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn3.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn3.Caption = "Código"
+        Me.GridColumn3.FieldName = "Código Loja"
+        Me.GridColumn3.Name = "GridColumn3"
+        Me.GridColumn3.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn3.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn3.OptionsColumn.ReadOnly = True
+        Me.GridColumn3.Visible = True
+        Me.GridColumn3.VisibleIndex = 1
+        Me.GridColumn3.Width = 225
+        'GridColumn4
+        Me.GridColumn4.Caption = "Loja"
+        Me.GridColumn4.FieldName = "Nome Loja"
+        Me.GridColumn4.Name = "GridColumn4"
+        Me.GridColumn4.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn4.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn4.OptionsColumn.ReadOnly = True
+        Me.GridColumn4.Visible = True
+        Me.GridColumn4.VisibleIndex = 2
+        Me.GridColumn4.Width = 513
+        'GridColumn5
+        Me.GridColumn5.Caption = "Cidade"
+        Me.GridColumn5.FieldName = "Cidade"
+        Me.GridColumn5.Name = "GridColumn5"
+        Me.GridColumn5.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn5.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn5.OptionsColumn.ReadOnly = True
+        Me.GridColumn5.Visible = True
+        Me.GridColumn5.VisibleIndex = 3
+        Me.GridColumn5.Width = 55
+        'GridColumn6
+        Me.GridColumn6.Caption = "UF"
+        Me.GridColumn6.FieldName = "Estado"
+        Me.GridColumn6.Name = "GridColumn6"
+        Me.GridColumn6.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn6.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridColumn6.OptionsColumn.ReadOnly = True
+        Me.GridColumn6.Visible = True
+        Me.GridColumn6.VisibleIndex = 4
+        Me.GridColumn6.Width = 24
+        'RepositoryItemImageComboBox3
+        Me.RepositoryItemImageComboBox3.AutoHeight = False
+        Me.RepositoryItemImageComboBox3.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemImageComboBox3.Items.AddRange(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() {New DevExpress.XtraEditors.Controls.ImageComboBoxItem("", True, 1)})
+        Me.RepositoryItemImageComboBox3.Name = "RepositoryItemImageComboBox3"
+        'GridView6
+        Me.GridView6.GridControl = Me.GridControlLojas
+        Me.GridView6.Name = "GridView6"
+        'OutlookPanelPeriodo
+        Me.OutlookPanelPeriodo.Collapsed = True
+        Me.OutlookPanelPeriodo.Controls.Add(Me.GroupBox1)
+        Me.OutlookPanelPeriodo.Dock = System.Windows.Forms.DockStyle.Top
+        Me.OutlookPanelPeriodo.Location = New System.Drawing.Point(0, 0)
+        Me.OutlookPanelPeriodo.Name = "OutlookPanelPeriodo"
+        Me.OutlookPanelPeriodo.Size = New System.Drawing.Size(270, 138)
+        Me.OutlookPanelPeriodo.TabIndex = 0
+        Me.OutlookPanelPeriodo.Text = "Filtros"
+        'GroupBox1
+        Me.GroupBox1.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.GroupBox1.Controls.Add(Me.ChkPreco)
+        Me.GroupBox1.Controls.Add(Me.ChkProcessados)
+        Me.GroupBox1.Controls.Add(Me.btFiltrar)
+        Me.GroupBox1.Controls.Add(Me.ChkInsumos)
+        Me.GroupBox1.Controls.Add(Me.ChkFornecedor)
+        Me.GroupBox1.Controls.Add(Me.chkEstoqueMaiorZero)
+        Me.GroupBox1.Controls.Add(Me.chkInventario)
+        Me.GroupBox1.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox1.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.GroupBox1.Location = New System.Drawing.Point(8, 24)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(248, 104)
+        Me.GroupBox1.TabIndex = 456
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = " Opcionais"
+        'chkEstoqueMaiorZero
+        Me.chkEstoqueMaiorZero.Location = New System.Drawing.Point(96, 72)
+        Me.chkEstoqueMaiorZero.Name = "chkEstoqueMaiorZero"
+        Me.chkEstoqueMaiorZero.Properties.Appearance.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkEstoqueMaiorZero.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.chkEstoqueMaiorZero.Properties.Appearance.Options.UseFont = True
+        Me.chkEstoqueMaiorZero.Properties.Appearance.Options.UseForeColor = True
+        Me.chkEstoqueMaiorZero.Properties.Caption = "Estoque > 0"
+        Me.chkEstoqueMaiorZero.Size = New System.Drawing.Size(96, 19)
+        Me.chkEstoqueMaiorZero.TabIndex = 10
+        'chkInventario
+        Me.chkInventario.Location = New System.Drawing.Point(8, 72)
+        Me.chkInventario.Name = "chkInventario"
+        Me.chkInventario.Properties.Appearance.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkInventario.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.chkInventario.Properties.Appearance.Options.UseFont = True
+        Me.chkInventario.Properties.Appearance.Options.UseForeColor = True
+        Me.chkInventario.Properties.Caption = "Inventário"
+        Me.chkInventario.Size = New System.Drawing.Size(96, 19)
+        Me.chkInventario.TabIndex = 11
+        'ChkPreco
+        Me.ChkPreco.Location = New System.Drawing.Point(96, 48)
+        Me.ChkPreco.Name = "ChkPreco"
+        Me.ChkPreco.Properties.Appearance.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ChkPreco.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.ChkPreco.Properties.Appearance.Options.UseFont = True
+        Me.ChkPreco.Properties.Appearance.Options.UseForeColor = True
+        Me.ChkPreco.Properties.Caption = "Sem Preço"
+        Me.ChkPreco.Size = New System.Drawing.Size(96, 19)
+        Me.ChkPreco.TabIndex = 9
+        'ChkProcessados
+        Me.ChkProcessados.Location = New System.Drawing.Point(96, 24)
+        Me.ChkProcessados.Name = "ChkProcessados"
+        Me.ChkProcessados.Properties.Appearance.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ChkProcessados.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.ChkProcessados.Properties.Appearance.Options.UseFont = True
+        Me.ChkProcessados.Properties.Appearance.Options.UseForeColor = True
+        Me.ChkProcessados.Properties.Caption = "Só Processados"
+        Me.ChkProcessados.Size = New System.Drawing.Size(104, 19)
+        Me.ChkProcessados.TabIndex = 7
+        'btFiltrar
+        Me.btFiltrar.BackColor = System.Drawing.Color.Transparent
+        Me.btFiltrar.Image = Nothing
+        Me.btFiltrar.Location = New System.Drawing.Point(186, 70)
+        Me.btFiltrar.Name = "btFiltrar"
+        Me.btFiltrar.Size = New System.Drawing.Size(48, 22)
+        Me.btFiltrar.TabIndex = 12
+        Me.btFiltrar.Text = "Filtrar"
+        'ChkInsumos
+        Me.ChkInsumos.Location = New System.Drawing.Point(8, 48)
+        Me.ChkInsumos.Name = "ChkInsumos"
+        Me.ChkInsumos.Properties.Appearance.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ChkInsumos.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.ChkInsumos.Properties.Appearance.Options.UseFont = True
+        Me.ChkInsumos.Properties.Appearance.Options.UseForeColor = True
+        Me.ChkInsumos.Properties.Caption = "Só Insumos"
+        Me.ChkInsumos.Size = New System.Drawing.Size(96, 19)
+        Me.ChkInsumos.TabIndex = 8
+        'ChkFornecedor
+        Me.ChkFornecedor.Location = New System.Drawing.Point(8, 24)
+        Me.ChkFornecedor.Name = "ChkFornecedor"
+        Me.ChkFornecedor.Properties.Appearance.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ChkFornecedor.Properties.Appearance.ForeColor = System.Drawing.Color.Navy
+        Me.ChkFornecedor.Properties.Appearance.Options.UseFont = True
+        Me.ChkFornecedor.Properties.Appearance.Options.UseForeColor = True
+        Me.ChkFornecedor.Properties.Caption = "Fornecedor"
+        Me.ChkFornecedor.Size = New System.Drawing.Size(96, 19)
+        Me.ChkFornecedor.TabIndex = 6
+        'PbAguarde
+        Me.PbAguarde.Active = False
+        Me.PbAguarde.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.PbAguarde.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdXPScheme
+        Me.PbAguarde.BackColor = System.Drawing.SystemColors.Control
+        Me.PbAguarde.Bevel = 0
+        Me.PbAguarde.BorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PbAguarde.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdBorderNone
+        Me.PbAguarde.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdDefault
+        Me.PbAguarde.CornerStyle = "10;10;10;10"
+        Me.PbAguarde.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(CType(11, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PbAguarde.DisabledFont = New System.Drawing.Font("Arial", 14.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.PbAguarde.DisabledForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PbAguarde.DisabledGradient = True
+        Me.PbAguarde.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.PbAguarde.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PbAguarde.DownBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PbAguarde.DownFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.PbAguarde.DownGradient = True
+        Me.PbAguarde.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.PbAguarde.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PbAguarde.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdVertical
+        Me.PbAguarde.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PbAguarde.Font = New System.Drawing.Font("Arial", 16.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PbAguarde.ForeColor = System.Drawing.Color.WhiteSmoke
+        Me.PbAguarde.Gradient = True
+        Me.PbAguarde.GradientColor1 = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.PbAguarde.GradientColor2 = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PbAguarde.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PbAguarde.Location = New System.Drawing.Point(317, 259)
+        Me.PbAguarde.Menu = True
+        Me.PbAguarde.MenuButtonStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle.asdRightTriangle
+        Me.PbAguarde.MenuSelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(140, Byte), Integer), CType(CType(203, Byte), Integer))
+        Me.PbAguarde.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PbAguarde.MouseInBorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdBorderNone
+        Me.PbAguarde.MouseInFont = New System.Drawing.Font("Arial", 14.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.PbAguarde.MouseInGradient = True
+        Me.PbAguarde.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.PbAguarde.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PbAguarde.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdDefault
+        Me.PbAguarde.Name = "PbAguarde"
+        Me.PbAguarde.ShowDefaultBorder = False
+        Me.PbAguarde.ShowMenuButtonTriangle = False
+        Me.PbAguarde.Size = New System.Drawing.Size(384, 51)
+        Me.PbAguarde.TabIndex = 452
+        Me.PbAguarde.TabStop = False
+        Me.PbAguarde.Text = "Aguarde, consultando servidor"
+        Me.PbAguarde.TextMargins = "0;0;0;0"
+        Me.PbAguarde.TextWrap = True
+        Me.PbAguarde.Visible = False
+        Me.PbAguarde.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdXPBlue
+        'PowerButton2
+        Me.PowerButton2.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdXPScheme
+        Me.PowerButton2.BackColor = System.Drawing.SystemColors.Control
+        Me.PowerButton2.BorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PowerButton2.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.asdBorderNone
+        Me.PowerButton2.DisabledFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton2.DisabledForeColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButton2.DisabledGradient = True
+        Me.PowerButton2.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton2.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton2.DisabledImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton2.DisabledImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButton2.DownBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButton2.DownFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton2.DownGradient = True
+        Me.PowerButton2.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(218, Byte), Integer), CType(CType(124, Byte), Integer))
+        Me.PowerButton2.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(8, Byte), Integer))
+        Me.PowerButton2.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdVertical
+        Me.PowerButton2.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PowerButton2.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PowerButton2.ForeColor = System.Drawing.Color.Navy
+        Me.PowerButton2.Gradient = True
+        Me.PowerButton2.GradientColor1 = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(252, Byte), Integer))
+        Me.PowerButton2.GradientColor2 = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(165, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PowerButton2.Image = CType(resources.GetObject("PowerButton2.Image"), System.Drawing.Image)
+        Me.PowerButton2.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PowerButton2.ImageEffectWhenMouseDown = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdBrighter
+        Me.PowerButton2.ImageEffectWhenMouseOver = Pelvatra.PowerTouch.PowerButtonEnum.asdImageEffect.asdScaleOut
+        Me.PowerButton2.ImageMargins = "5;3;5;5"
+        Me.PowerButton2.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.PowerButton2.Location = New System.Drawing.Point(0, 0)
+        Me.PowerButton2.Menu = True
+        Me.PowerButton2.MenuButtonStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle.asdRightTriangle
+        Me.PowerButton2.MenuFont = New System.Drawing.Font("Arial", 8.25!)
+        Me.PowerButton2.MenuForeColor = System.Drawing.Color.Navy
+        Me.PowerButton2.MenuItems.AddRange(New Pelvatra.PowerTouch.PowerButtonMenuItem() {Me.PbMenuImprime, Me.PbMenuExporta})
+        Me.PowerButton2.MenuSelectionForeColor = System.Drawing.Color.Black
+        Me.PowerButton2.MenuSidebar = True
+        Me.PowerButton2.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.PowerButton2.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Italic)
+        Me.PowerButton2.MouseInGradient = True
+        Me.PowerButton2.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.PowerButton2.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.PowerButton2.Name = "PowerButton2"
+        Me.PowerButton2.ShowDefaultBorder = False
+        Me.PowerButton2.Size = New System.Drawing.Size(120, 30)
+        Me.PowerButton2.TabIndex = 456
+        Me.PowerButton2.TabStop = False
+        Me.PowerButton2.Text = "&Operações"
+        Me.PowerButton2.TextMargins = "16;0;0;0"
+        Me.PowerButton2.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdXPBlue
+        'PbMenuImprime
+        Me.PbMenuImprime.Index = 0
+        Me.PbMenuImprime.Shortcut = System.Windows.Forms.Shortcut.F2
+        Me.PbMenuImprime.Text = "Imprime"
+        'PbMenuExporta
+        Me.PbMenuExporta.Index = 1
+        Me.PbMenuExporta.MenuItems.AddRange(New Pelvatra.PowerTouch.PowerButtonMenuItem() {Me.PbMenuExportaExcel, Me.PbMenuExportaHTML, Me.PbMenuExportaTXT})
+        Me.PbMenuExporta.Text = "Exportar"
+        'PbMenuExportaExcel
+        Me.PbMenuExportaExcel.Index = 0
+        Me.PbMenuExportaExcel.Text = "Excel"
+        'PbMenuExportaHTML
+        Me.PbMenuExportaHTML.Index = 1
+        Me.PbMenuExportaHTML.Text = "Html"
+        'PbMenuExportaTXT
+        Me.PbMenuExportaTXT.Index = 2
+        Me.PbMenuExportaTXT.Text = "Txt"
+        'Appearance
+        Me.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(198, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.ClientSize = New System.Drawing.Size(1018, 707)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.PowerButton2)
+        Me.Controls.Add(Me.PbAguarde)
+        Me.Controls.Add(Me.PbMenuFim)
+        Me.Controls.Add(Me.PowerButton6)
+        Me.Controls.Add(Me.PowerButton1)
+        Me.Controls.Add(Me.PbBarraRodape)
+        Me.Controls.Add(Me.PowerButton7)
+        Me.Controls.Add(Me.StiOutlookBarInfosProdutos)
+        Me.Controls.Add(Me.PanelControl1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MinimizeBox = False
+        Me.Name = "FRM_RelatorioEstoqueGeral"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = " Relatório de Estoque"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl1.ResumeLayout(False)
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCalcEdit2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.StiOutlookBarInfosProdutos.ResumeLayout(False)
+        Me.OutlookPanelLojas.ResumeLayout(False)
+        CType(Me.GridControlLojas, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemImageComboBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView6, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.OutlookPanelPeriodo.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        CType(Me.chkEstoqueMaiorZero.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkInventario.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ChkPreco.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ChkProcessados.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ChkInsumos.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ChkFornecedor.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

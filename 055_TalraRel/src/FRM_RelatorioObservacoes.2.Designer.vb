@@ -1,0 +1,4 @@
+Partial Class FRM_RelatorioObservacoes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class FRM_RelatorioProdutosCMV
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

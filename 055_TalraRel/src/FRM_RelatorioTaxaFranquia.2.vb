@@ -1,0 +1,4 @@
+Partial Public Class FRM_RelatorioTaxaFranquia
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class FRM_Relatorio_Analise_Produto_2
+	Inherits DevExpress.XtraEditors.XtraForm
+
+	Friend WithEvents ColQtdeInventarioUnCompra As DevExpress.XtraGrid.Columns.GridColumn
+	Friend WithEvents ColQtdeInventario As DevExpress.XtraGrid.Columns.GridColumn
+	Friend WithEvents ColDataInventario As DevExpress.XtraGrid.Columns.GridColumn
+	Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+	Friend WithEvents RepositoryItemCalcEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+	Friend WithEvents StiOutlookBar1 As Stimulsoft.Controls.StiOutlookBar
+	Friend WithEvents gcInventario As DevExpress.XtraGrid.GridControl
+	Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+	Friend WithEvents ColDataIventario As DevExpress.XtraGrid.Columns.GridColumn
+	Friend WithEvents ColInventario As DevExpress.XtraGrid.Columns.GridColumn
+	Friend WithEvents ColInventarioUnCompra As DevExpress.XtraGrid.Columns.GridColumn
+	Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+	Friend WithEvents RepositoryItemLookUpEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+	Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+	Friend WithEvents ColDiferenca As DevExpress.XtraGrid.Columns.GridColumn
+	Friend WithEvents txtQtde As Controles.TextoNumerico
+	Friend WithEvents txtUnidade As Controles.TextoNumerico
+	Friend WithEvents txtFator As Controles.TextoNumerico
+	Friend WithEvents Label3 As System.Windows.Forms.Label
+	Friend WithEvents Label5 As System.Windows.Forms.Label
+	Friend WithEvents Label6 As System.Windows.Forms.Label
+	Friend WithEvents txtUnidadeCompra As Controles.TextoNumerico
+	Friend WithEvents txtQtdeCompra As Controles.TextoNumerico
+	Friend WithEvents PbMenuImprimeInventario As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuImprimeCompra As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuImprimeSaida As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuImprimeVendaDireta As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuImprimeVendaComposicao As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaInventario As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaCompra As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaSaida As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaVendaDireta As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaVendaComposicao As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaInventarioExcel As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaInventarioHtml As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaInventarioTxt As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaCompraExcel As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaCompraHtml As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaCompraTxt As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaSaidaExcel As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaSaidaHtml As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaSaidaTxt As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaVendaDiretaExcel As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaVendaDiretaHtml As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaVendaDiretaTxt As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaVendaComposicaoExcel As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaVendaComposicaoHtml As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents PbMenuExportaVendaComposicaoTxt As Pelvatra.PowerTouch.PowerButtonMenuItem
+	Friend WithEvents OutlookPanelLojas As Stimulsoft.Controls.StiOutlookPanel
+	Friend WithEvents sopVendaComposicao As Stimulsoft.Controls.StiOutlookPanel
+End Class

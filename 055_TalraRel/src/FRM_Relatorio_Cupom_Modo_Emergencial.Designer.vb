@@ -1,0 +1,16 @@
+Partial Class FRM_Relatorio_Cupom_Modo_Emergencial
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents ColSerieNotaFiscal As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColSubserieNotaFiscal As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColValorTotal As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PowerButton2 As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuImprime As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExporta As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaExcel As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaHTML As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaTXT As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents chkECF As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkModoEmergencial As DevExpress.XtraEditors.CheckEdit
+
+End Class

@@ -1,0 +1,26 @@
+Partial Class FRM_Relatorio_Inventario
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents EditaTexto As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents EditaCalculadora As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents ColLoja As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents chkMotivo As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkOperador As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ColData As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColOperador As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColInventario As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColQtdeAtual As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents chkInventario As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ColQtdeContada As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColDiferenca As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents chkTotalizadorValor As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkEstoque As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ColEstoque As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PowerButton2 As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuImprime As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExporta As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaExcel As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaHTML As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaTXT As Pelvatra.PowerTouch.PowerButtonMenuItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class FRM_Relatorio_Movimento_Cofre
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents lblCampo4_1 As System.Windows.Forms.Label
+    Friend WithEvents lblCampo4_3 As System.Windows.Forms.Label
+    Friend WithEvents outlookVendas As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents gboxVendas As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox40 As System.Windows.Forms.PictureBox
+    Friend WithEvents txtCampo5_2 As Controles.TextoNumerico
+    Friend WithEvents lblCampo5_2 As System.Windows.Forms.Label
+    Friend WithEvents txtCampo5_1 As Controles.TextoNumerico
+    Friend WithEvents lblCampo5_1 As System.Windows.Forms.Label
+    Friend WithEvents outlookHistorico As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents gboxHistorico As System.Windows.Forms.GroupBox
+    Friend WithEvents txtHistorico As System.Windows.Forms.RichTextBox
+    Friend WithEvents txtCampo1_19 As Controles.TextoNumerico
+    Friend WithEvents txtCampo1_18 As Controles.TextoNumerico
+    Friend WithEvents txtCampo1_17 As Controles.TextoNumerico
+    Friend WithEvents txtCampo1_16 As Controles.TextoNumerico
+    Friend WithEvents txtCampo1_15 As Controles.TextoNumerico
+    Friend WithEvents txtCampo1_14 As Controles.TextoNumerico
+    Friend WithEvents txtCampo1_13 As Controles.TextoNumerico
+    Friend WithEvents txtCampo1_12 As Controles.TextoNumerico
+    Friend WithEvents txtCampo1_11 As Controles.TextoNumerico
+    Friend WithEvents txtCampo1_10 As Controles.TextoNumerico
+    Friend WithEvents txtCampo1_9 As Controles.TextoNumerico
+    Friend WithEvents lblCampo1_19 As System.Windows.Forms.Label
+    Friend WithEvents lblCampo1_18 As System.Windows.Forms.Label
+    Friend WithEvents lblCampo1_17 As System.Windows.Forms.Label
+    Friend WithEvents lblCampo1_16 As System.Windows.Forms.Label
+    Friend WithEvents lblCampo1_15 As System.Windows.Forms.Label
+    Friend WithEvents lblCampo1_14 As System.Windows.Forms.Label
+    Friend WithEvents lblCampo1_13 As System.Windows.Forms.Label
+    Friend WithEvents lblCampo1_12 As System.Windows.Forms.Label
+    Friend WithEvents lblCampo1_11 As System.Windows.Forms.Label
+    Friend WithEvents lblCampo1_10 As System.Windows.Forms.Label
+    Friend WithEvents lblCampo1_9 As System.Windows.Forms.Label
+    Friend WithEvents PwbOperacoes As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuGravar As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuFinalizar As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExcluir As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents ColunaNumeroUm As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColunaCampoUm As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemMemoEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemMemoEdit
+    Friend WithEvents ColunaValorUm As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColunaSpace As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColunaNumeroDois As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColunaCampoDois As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColunaValorDois As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gcCampo As DevExpress.XtraGrid.GridControl
+    Friend WithEvents txtData As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents PbMenuCancelar As Pelvatra.PowerTouch.PowerButtonMenuItem
+End Class

@@ -1,0 +1,57 @@
+Partial Class FRM_Relatorio_Produto_Por_Hora
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents PbMenuExportaExcel As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaHTML As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuExportaTXT As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents chkLoja As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents ColTotalDia As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col00 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col01 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col02 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col03 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col04 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col05 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col06 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col07 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col08 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col09 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col10 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col11 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col12 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col13 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col14 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col15 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col16 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col17 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col18 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col19 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col20 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col21 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col22 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col23 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColLoja As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColData As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColCaixa As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColPeriodo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents chkCaixa As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkData As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkGrupo As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkFornecedor As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkPeriodo As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkProduto As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkSubgrupo As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents ColFornecedor As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColGrupo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColSubgrupo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColCodigo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColProduto As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents chkTotalizadorParcial As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents OutlookPanelLojas As Stimulsoft.Controls.StiOutlookPanel
+    Friend WithEvents chkMarcado As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents btnFiltrar As Stimulsoft.Controls.StiButton
+    Friend WithEvents chkPorValor As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkPorQuantidade As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkPorDataCaixa As Stimulsoft.Controls.StiCheckBox
+    Friend WithEvents chkEsconderColunasZeradas As Stimulsoft.Controls.StiCheckBox
+End Class

@@ -1,0 +1,66 @@
+Partial Class FRM_Saida_Almoxarifado
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents PbMenuSelecionaProdutos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesSelecionarGrupos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesSelecionarSubgrupos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesSelecionarFornecedores As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesCancelamento As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesCancelamentoLinha As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuOperacoesCancelamentoTotal As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents txtGrupo As Controles.TextoNumerico
+    Friend WithEvents txtSubgrupo As Controles.TextoNumerico
+    Friend WithEvents lblCodigoProduto As System.Windows.Forms.Label
+    Friend WithEvents txtCodigoProduto As Controles.TextoNumerico
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtResponsavel As Controles.TextoNumerico
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PbMenuOperacoesSelecionarProduto As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents Calendario As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents EditaTexto As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents chkEncerrada As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents EditaCalculadora As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents cbEstoque As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cbEstoqueDestino As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents PwBtCadastros As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuCadastroComposicoes As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCadastroEstoque As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCadastroGrupoSubgrupo As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCadastroLojas As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCadastroProdutos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents txtDataTransferencia As Controles.TextoNumerico
+    Friend WithEvents txtCodigoTransferencia As Controles.TextoNumerico
+    Friend WithEvents ColQtdeSaida As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents ColMotivo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents chkDataOntem As System.Windows.Forms.CheckBox
+    Friend WithEvents txtNomeProduto As Controles.TextoNumerico
+    Friend WithEvents txtQtdeOrigem As Controles.TextoNumerico
+    Friend WithEvents txtPrecoCompra As Controles.TextoNumerico
+    Friend WithEvents txtUnidadeVenda As Controles.TextoNumerico
+    Friend WithEvents txtFator As Controles.TextoNumerico
+    Friend WithEvents txtUnidadeCompra As Controles.TextoNumerico
+    Friend WithEvents txtQtdeTransferencia As Controles.TextoNumerico
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents btAdicionar As Stimulsoft.Controls.StiButton
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents CbMotivo As Stimulsoft.Controls.StiComboBox
+    Friend WithEvents ColComposto As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColGUID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColProcessado As DevExpress.XtraGrid.Columns.GridColumn
+
+End Class

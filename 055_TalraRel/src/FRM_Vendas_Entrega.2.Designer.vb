@@ -1,0 +1,56 @@
+Partial Class FRM_Vendas_Entrega
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtCodigo As Global.Controles.TextoNumerico
+    Friend WithEvents lblCodigo As System.Windows.Forms.Label
+    Friend WithEvents txtTelefone As Global.Controles.TextoNumerico
+    Friend WithEvents lblTelefone As System.Windows.Forms.Label
+    Friend WithEvents txtTaxaEntrega As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents lblSubtotal As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents lblTaxaEntrega As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents lblDesconto As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents lblTotal As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents PControl_Cliente As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblFormaPgto As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents txtFormaPgto As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents lbHoraPedido As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents txtHoraPedido As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents lblTempo As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents txtTempo As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents lblEntregador As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents txtEntregador As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuCadastro_Novo_Cliente As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuProcura_Clientes As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuTelaCartao As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents txtServico As System.Windows.Forms.Label
+    Friend WithEvents txtContadorInteiros As System.Windows.Forms.Label
+    Friend WithEvents PbMapaEntrega As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuControle_Entregadores As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCardapio As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents txtPedido As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents lblPedido As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Friend WithEvents PbMenuNPedido As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents ColunaCupom As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColunaContador As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PbMenuRepeteUltimoPedido As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuListarPedidosAnteriores As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuRepetePedidoSelecionado As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuRecebimentoEntregador As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCancelaDesconto As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuCadastro_Descontos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents txtTaxaCliente As Global.Controles.TextoNumerico
+    Friend WithEvents txtTaxaReal As Global.Controles.TextoNumerico
+    Friend WithEvents PbMenuCadastro_Ruas_CEP As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents lblOperador As Pelvatra.PowerTouch.PowerButton
+    Friend WithEvents PbMenuHistoricoCliente As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuLancarProdutoCortesia As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents txtPontos As Global.Controles.TextoNumerico
+    Friend WithEvents lblPontos As System.Windows.Forms.Label
+    Friend WithEvents PbMenuVisualizaPedidos As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuReimprimeCaixas As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuVisualizaResumo As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuColocaAtendimentoEspera As Pelvatra.PowerTouch.PowerButtonMenuItem
+    Friend WithEvents PbMenuLiquidaPontoCliente As Pelvatra.PowerTouch.PowerButtonMenuItem
+End Class

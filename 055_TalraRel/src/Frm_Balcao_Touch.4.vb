@@ -1,0 +1,753 @@
+Option Strict Off
+Option Explicit On
+Imports DevExpress.XtraEditors
+Imports System.Data.SqlClient
+Imports System.Drawing.Printing
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Shared
+Imports System.Windows.Forms
+Imports DevExpress.XtraGrid.Views.Grid
+Imports System.Diagnostics
+Imports VB = Microsoft.VisualBasic
+Imports System.Data.OleDb
+Imports VendasContasMovimento.TFTButton
+Imports VendasContasMovimento.Sistema.Banco
+Imports VendasContasMovimento.Sistema.Leitura
+
+Partial Public Class Frm_Balcao_Touch
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart3()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Frm_Balcao_Touch))
+        '
+        'PwbAdicional
+        '
+        Me.PwbAdicional.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PwbAdicional.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PwbAdicional.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.PwbAdicional.Name = "PwbAdicional"
+        Me.PwbAdicional.ShowDefaultBorder = False
+        Me.PwbAdicional.ShowFocusBorder = False
+        Me.PwbAdicional.Size = New System.Drawing.Size(48, 64)
+        Me.PwbAdicional.TabIndex = 258
+        Me.PwbAdicional.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PwbAdicional.TextMargins = "0;0;0;0"
+        Me.PwbAdicional.TextWrap = True
+        Me.PwbAdicional.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'PbtxtOperador
+        '
+        Me.PbtxtOperador.Active = False
+        Me.PbtxtOperador.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PbtxtOperador.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.PbtxtOperador.BackColor = System.Drawing.SystemColors.Control
+        Me.PbtxtOperador.Bevel = 0
+        Me.PbtxtOperador.BorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PbtxtOperador.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.ctsNone
+        Me.PbtxtOperador.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.PbtxtOperador.CornerRoundingLevel = "0;0;0;0"
+        Me.PbtxtOperador.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PbtxtOperador.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PbtxtOperador.DisabledGradient = True
+        Me.PbtxtOperador.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PbtxtOperador.DownFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PbtxtOperador.DownGradient = True
+        Me.PbtxtOperador.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(41, Byte), CType(93, Byte), CType(167, Byte))
+        Me.PbtxtOperador.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(91, Byte), CType(123, Byte), CType(167, Byte))
+        Me.PbtxtOperador.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.PbtxtOperador.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.PbtxtOperador.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PbtxtOperador.ForeColor = System.Drawing.Color.Navy
+        Me.PbtxtOperador.Gradient = True
+        Me.PbtxtOperador.GradientColor1 = System.Drawing.Color.FromArgb(CType(203, Byte), CType(225, Byte), CType(252, Byte))
+        Me.PbtxtOperador.GradientColor2 = System.Drawing.Color.FromArgb(CType(125, Byte), CType(165, Byte), CType(224, Byte))
+        Me.PbtxtOperador.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PbtxtOperador.Location = New System.Drawing.Point(56, 714)
+        Me.PbtxtOperador.Menu = True
+        Me.PbtxtOperador.MenuButtonStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle.ctsXP
+        Me.PbtxtOperador.MenuSelectionBackColor = System.Drawing.Color.FromArgb(CType(106, Byte), CType(140, Byte), CType(203, Byte))
+        Me.PbtxtOperador.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PbtxtOperador.MouseInBorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.ctsNone
+        Me.PbtxtOperador.MouseInFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PbtxtOperador.MouseInGradient = True
+        Me.PbtxtOperador.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(41, Byte), CType(93, Byte), CType(167, Byte))
+        Me.PbtxtOperador.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(91, Byte), CType(123, Byte), CType(167, Byte))
+        Me.PbtxtOperador.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.PbtxtOperador.Name = "PbtxtOperador"
+        Me.PbtxtOperador.ShowDefaultBorder = False
+        Me.PbtxtOperador.ShowMenuButtonTriangle = False
+        Me.PbtxtOperador.Size = New System.Drawing.Size(168, 18)
+        Me.PbtxtOperador.TabIndex = 224
+        Me.PbtxtOperador.Text = "MISTER CHEF NET"
+        Me.PbtxtOperador.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PbtxtOperador.TextMargins = "3;0;0;0"
+        Me.PbtxtOperador.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'PbRodapeVersaoAtual
+        '
+        Me.PbRodapeVersaoAtual.Active = False
+        Me.PbRodapeVersaoAtual.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PbRodapeVersaoAtual.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.PbRodapeVersaoAtual.BackColor = System.Drawing.SystemColors.Control
+        Me.PbRodapeVersaoAtual.Bevel = 0
+        Me.PbRodapeVersaoAtual.BorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PbRodapeVersaoAtual.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.ctsNone
+        Me.PbRodapeVersaoAtual.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.PbRodapeVersaoAtual.CornerRoundingLevel = "0;0;0;0"
+        Me.PbRodapeVersaoAtual.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PbRodapeVersaoAtual.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PbRodapeVersaoAtual.DisabledGradient = True
+        Me.PbRodapeVersaoAtual.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PbRodapeVersaoAtual.DownFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PbRodapeVersaoAtual.DownGradient = True
+        Me.PbRodapeVersaoAtual.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(41, Byte), CType(93, Byte), CType(167, Byte))
+        Me.PbRodapeVersaoAtual.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(91, Byte), CType(123, Byte), CType(167, Byte))
+        Me.PbRodapeVersaoAtual.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.PbRodapeVersaoAtual.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.PbRodapeVersaoAtual.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PbRodapeVersaoAtual.ForeColor = System.Drawing.Color.Navy
+        Me.PbRodapeVersaoAtual.Gradient = True
+        Me.PbRodapeVersaoAtual.GradientColor1 = System.Drawing.Color.FromArgb(CType(203, Byte), CType(225, Byte), CType(252, Byte))
+        Me.PbRodapeVersaoAtual.GradientColor2 = System.Drawing.Color.FromArgb(CType(125, Byte), CType(165, Byte), CType(224, Byte))
+        Me.PbRodapeVersaoAtual.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PbRodapeVersaoAtual.Location = New System.Drawing.Point(224, 714)
+        Me.PbRodapeVersaoAtual.Menu = True
+        Me.PbRodapeVersaoAtual.MenuButtonStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle.ctsXP
+        Me.PbRodapeVersaoAtual.MenuSelectionBackColor = System.Drawing.Color.FromArgb(CType(106, Byte), CType(140, Byte), CType(203, Byte))
+        Me.PbRodapeVersaoAtual.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PbRodapeVersaoAtual.MouseInBorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.ctsNone
+        Me.PbRodapeVersaoAtual.MouseInFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PbRodapeVersaoAtual.MouseInGradient = True
+        Me.PbRodapeVersaoAtual.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(41, Byte), CType(93, Byte), CType(167, Byte))
+        Me.PbRodapeVersaoAtual.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(91, Byte), CType(123, Byte), CType(167, Byte))
+        Me.PbRodapeVersaoAtual.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.PbRodapeVersaoAtual.Name = "PbRodapeVersaoAtual"
+        Me.PbRodapeVersaoAtual.ShowDefaultBorder = False
+        Me.PbRodapeVersaoAtual.ShowMenuButtonTriangle = False
+        Me.PbRodapeVersaoAtual.Size = New System.Drawing.Size(272, 18)
+        Me.PbRodapeVersaoAtual.TabIndex = 228
+        Me.PbRodapeVersaoAtual.Text = "Mister Chef.net PED - Versão: 01.09"
+        Me.PbRodapeVersaoAtual.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PbRodapeVersaoAtual.TextMargins = "3;0;0;0"
+        Me.PbRodapeVersaoAtual.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'PWBtHora
+        '
+        Me.PWBtHora.Active = False
+        Me.PWBtHora.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PWBtHora.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.PWBtHora.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtHora.Bevel = 0
+        Me.PWBtHora.BorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtHora.BorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.ctsNone
+        Me.PWBtHora.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.PWBtHora.CornerRoundingLevel = "0;0;0;0"
+        Me.PWBtHora.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtHora.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PWBtHora.DisabledGradient = True
+        Me.PWBtHora.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtHora.DownFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PWBtHora.DownGradient = True
+        Me.PWBtHora.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(41, Byte), CType(93, Byte), CType(167, Byte))
+        Me.PWBtHora.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(91, Byte), CType(123, Byte), CType(167, Byte))
+        Me.PWBtHora.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.PWBtHora.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.PWBtHora.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtHora.ForeColor = System.Drawing.Color.Navy
+        Me.PWBtHora.Gradient = True
+        Me.PWBtHora.GradientColor1 = System.Drawing.Color.FromArgb(CType(203, Byte), CType(225, Byte), CType(252, Byte))
+        Me.PWBtHora.GradientColor2 = System.Drawing.Color.FromArgb(CType(125, Byte), CType(165, Byte), CType(224, Byte))
+        Me.PWBtHora.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PWBtHora.Location = New System.Drawing.Point(496, 714)
+        Me.PWBtHora.Menu = True
+        Me.PWBtHora.MenuButtonStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdMenuButtonStyle.ctsXP
+        Me.PWBtHora.MenuSelectionBackColor = System.Drawing.Color.FromArgb(CType(106, Byte), CType(140, Byte), CType(203, Byte))
+        Me.PWBtHora.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtHora.MouseInBorderStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle.ctsNone
+        Me.PWBtHora.MouseInFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PWBtHora.MouseInGradient = True
+        Me.PWBtHora.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(41, Byte), CType(93, Byte), CType(167, Byte))
+        Me.PWBtHora.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(91, Byte), CType(123, Byte), CType(167, Byte))
+        Me.PWBtHora.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.PWBtHora.Name = "PWBtHora"
+        Me.PWBtHora.ShowDefaultBorder = False
+        Me.PWBtHora.ShowMenuButtonTriangle = False
+        Me.PWBtHora.Size = New System.Drawing.Size(112, 18)
+        Me.PWBtHora.TabIndex = 223
+        Me.PWBtHora.Text = "10/10/2006 10:30"
+        Me.PWBtHora.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PWBtHora.TextMargins = "0;0;0;0"
+        Me.PWBtHora.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'pbNumero4
+        '
+        Me.pbNumero4.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.pbNumero4.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.pbNumero4.BackColor = System.Drawing.SystemColors.Control
+        Me.pbNumero4.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero4.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero4.CornerRoundingLevel = "2;2;2;2"
+        Me.pbNumero4.CornerStyle = "2;2;2;2"
+        Me.pbNumero4.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.pbNumero4.DisabledFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero4.DisabledGradient = True
+        Me.pbNumero4.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero4.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero4.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero4.DownFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero4.DownForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero4.DownGradient = True
+        Me.pbNumero4.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.pbNumero4.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.pbNumero4.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.pbNumero4.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.pbNumero4.Font = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero4.ForeColor = System.Drawing.Color.White
+        Me.pbNumero4.Gradient = True
+        Me.pbNumero4.GradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero4.GradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero4.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.pbNumero4.ImageMargins = "4;3;6;6"
+        Me.pbNumero4.Location = New System.Drawing.Point(176, 199)
+        Me.pbNumero4.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero4.MouseInFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero4.MouseInForeColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(255, Byte))
+        Me.pbNumero4.MouseInGradient = True
+        Me.pbNumero4.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.pbNumero4.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.pbNumero4.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero4.Name = "pbNumero4"
+        Me.pbNumero4.ShowDefaultBorder = False
+        Me.pbNumero4.ShowFocusBorder = False
+        Me.pbNumero4.Size = New System.Drawing.Size(80, 64)
+        Me.pbNumero4.TabIndex = 247
+        Me.pbNumero4.Text = "4"
+        Me.pbNumero4.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.pbNumero4.TextMargins = "0;4;0;0"
+        Me.pbNumero4.TextWrap = True
+        Me.pbNumero4.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'PWBtGrupo12
+        '
+        Me.PWBtGrupo12.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtGrupo12.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.PWBtGrupo12.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtGrupo12.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo12.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.PWBtGrupo12.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtGrupo12.CornerStyle = "2;2;2;2"
+        Me.PWBtGrupo12.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtGrupo12.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo12.DisabledGradient = True
+        Me.PWBtGrupo12.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo12.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo12.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo12.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo12.DownGradient = True
+        Me.PWBtGrupo12.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PWBtGrupo12.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PWBtGrupo12.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.PWBtGrupo12.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.PWBtGrupo12.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtGrupo12.ForeColor = System.Drawing.Color.Navy
+        Me.PWBtGrupo12.Gradient = True
+        Me.PWBtGrupo12.GradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo12.GradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo12.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PWBtGrupo12.ImageMargins = "4;3;6;6"
+        Me.PWBtGrupo12.Location = New System.Drawing.Point(446, 659)
+        Me.PWBtGrupo12.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo12.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo12.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo12.MouseInGradient = True
+        Me.PWBtGrupo12.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PWBtGrupo12.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PWBtGrupo12.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.PWBtGrupo12.Name = "PWBtGrupo12"
+        Me.PWBtGrupo12.ShowDefaultBorder = False
+        Me.PWBtGrupo12.ShowFocusBorder = False
+        Me.PWBtGrupo12.Size = New System.Drawing.Size(80, 64)
+        Me.PWBtGrupo12.TabIndex = 82
+        Me.PWBtGrupo12.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PWBtGrupo12.TextMargins = "0;0;0;0"
+        Me.PWBtGrupo12.TextWrap = True
+        Me.PWBtGrupo12.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'pbProduto
+        '
+        Me.pbProduto.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.pbProduto.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.pbProduto.BackColor = System.Drawing.SystemColors.Control
+        Me.pbProduto.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbProduto.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbProduto.CornerRoundingLevel = "2;2;2;2"
+        Me.pbProduto.CornerStyle = "2;2;2;2"
+        Me.pbProduto.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.pbProduto.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.pbProduto.DisabledGradient = True
+        Me.pbProduto.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbProduto.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbProduto.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbProduto.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.pbProduto.DownGradient = True
+        Me.pbProduto.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.pbProduto.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.pbProduto.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.pbProduto.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.pbProduto.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.pbProduto.ForeColor = System.Drawing.Color.Navy
+        Me.pbProduto.Gradient = True
+        Me.pbProduto.GradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbProduto.GradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbProduto.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.pbProduto.ImageMargins = "4;3;6;6"
+        Me.pbProduto.Location = New System.Drawing.Point(352, 342)
+        Me.pbProduto.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbProduto.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.pbProduto.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbProduto.MouseInGradient = True
+        Me.pbProduto.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.pbProduto.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.pbProduto.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbProduto.Name = "pbProduto"
+        Me.pbProduto.ShowDefaultBorder = False
+        Me.pbProduto.ShowFocusBorder = False
+        Me.pbProduto.Size = New System.Drawing.Size(80, 64)
+        Me.pbProduto.TabIndex = 254
+        Me.pbProduto.Text = "Nome do Produto"
+        Me.pbProduto.TextMargins = "0;0;0;0"
+        Me.pbProduto.TextWrap = True
+        Me.pbProduto.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'pbCodigoApaga
+        '
+        Me.pbCodigoApaga.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.pbCodigoApaga.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.pbCodigoApaga.BackColor = System.Drawing.SystemColors.Control
+        Me.pbCodigoApaga.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbCodigoApaga.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbCodigoApaga.CornerRoundingLevel = "2;2;2;2"
+        Me.pbCodigoApaga.CornerStyle = "2;2;2;2"
+        Me.pbCodigoApaga.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.pbCodigoApaga.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.pbCodigoApaga.DisabledGradient = True
+        Me.pbCodigoApaga.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbCodigoApaga.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbCodigoApaga.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbCodigoApaga.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.pbCodigoApaga.DownGradient = True
+        Me.pbCodigoApaga.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.pbCodigoApaga.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.pbCodigoApaga.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.pbCodigoApaga.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.pbCodigoApaga.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.pbCodigoApaga.ForeColor = System.Drawing.Color.Navy
+        Me.pbCodigoApaga.Gradient = True
+        Me.pbCodigoApaga.GradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbCodigoApaga.GradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbCodigoApaga.Image = CType(resources.GetObject("pbCodigoApaga.Image"), System.Drawing.Image)
+        Me.pbCodigoApaga.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.pbCodigoApaga.ImageMargins = "6;8;6;6"
+        Me.pbCodigoApaga.ImageTransparentColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
+        Me.pbCodigoApaga.Location = New System.Drawing.Point(176, 342)
+        Me.pbCodigoApaga.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbCodigoApaga.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.pbCodigoApaga.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbCodigoApaga.MouseInGradient = True
+        Me.pbCodigoApaga.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.pbCodigoApaga.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.pbCodigoApaga.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbCodigoApaga.Name = "pbCodigoApaga"
+        Me.pbCodigoApaga.ShowDefaultBorder = False
+        Me.pbCodigoApaga.ShowFocusBorder = False
+        Me.pbCodigoApaga.Size = New System.Drawing.Size(80, 64)
+        Me.pbCodigoApaga.TabIndex = 255
+        Me.pbCodigoApaga.Text = "Codigo"
+        Me.pbCodigoApaga.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.pbCodigoApaga.TextMargins = "0;0;0;6"
+        Me.pbCodigoApaga.TextWrap = True
+        Me.pbCodigoApaga.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPOliveScheme
+        '
+        'pbNumero0
+        '
+        Me.pbNumero0.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.pbNumero0.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.pbNumero0.BackColor = System.Drawing.SystemColors.Control
+        Me.pbNumero0.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero0.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero0.CornerRoundingLevel = "2;2;2;2"
+        Me.pbNumero0.CornerStyle = "2;2;2;2"
+        Me.pbNumero0.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.pbNumero0.DisabledFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero0.DisabledGradient = True
+        Me.pbNumero0.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero0.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero0.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero0.DownFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero0.DownForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero0.DownGradient = True
+        Me.pbNumero0.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.pbNumero0.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.pbNumero0.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.pbNumero0.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.pbNumero0.Font = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero0.ForeColor = System.Drawing.Color.White
+        Me.pbNumero0.Gradient = True
+        Me.pbNumero0.GradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero0.GradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero0.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.pbNumero0.ImageMargins = "4;3;6;6"
+        Me.pbNumero0.Location = New System.Drawing.Point(264, 342)
+        Me.pbNumero0.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero0.MouseInFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero0.MouseInForeColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(255, Byte))
+        Me.pbNumero0.MouseInGradient = True
+        Me.pbNumero0.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.pbNumero0.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.pbNumero0.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero0.Name = "pbNumero0"
+        Me.pbNumero0.ShowDefaultBorder = False
+        Me.pbNumero0.ShowFocusBorder = False
+        Me.pbNumero0.Size = New System.Drawing.Size(80, 64)
+        Me.pbNumero0.TabIndex = 243
+        Me.pbNumero0.Text = "0"
+        Me.pbNumero0.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.pbNumero0.TextMargins = "0;4;0;0"
+        Me.pbNumero0.TextWrap = True
+        Me.pbNumero0.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'pbNumero3
+        '
+        Me.pbNumero3.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.pbNumero3.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.pbNumero3.BackColor = System.Drawing.SystemColors.Control
+        Me.pbNumero3.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero3.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero3.CornerRoundingLevel = "2;2;2;2"
+        Me.pbNumero3.CornerStyle = "2;2;2;2"
+        Me.pbNumero3.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.pbNumero3.DisabledFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero3.DisabledGradient = True
+        Me.pbNumero3.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero3.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero3.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero3.DownFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero3.DownForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero3.DownGradient = True
+        Me.pbNumero3.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.pbNumero3.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.pbNumero3.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.pbNumero3.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.pbNumero3.Font = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero3.ForeColor = System.Drawing.Color.White
+        Me.pbNumero3.Gradient = True
+        Me.pbNumero3.GradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero3.GradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero3.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.pbNumero3.ImageMargins = "4;3;6;6"
+        Me.pbNumero3.Location = New System.Drawing.Point(352, 270)
+        Me.pbNumero3.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero3.MouseInFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero3.MouseInGradient = True
+        Me.pbNumero3.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.pbNumero3.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.pbNumero3.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero3.Name = "pbNumero3"
+        Me.pbNumero3.ShowDefaultBorder = False
+        Me.pbNumero3.ShowFocusBorder = False
+        Me.pbNumero3.Size = New System.Drawing.Size(80, 64)
+        Me.pbNumero3.TabIndex = 246
+        Me.pbNumero3.Text = "3"
+        Me.pbNumero3.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.pbNumero3.TextMargins = "0;4;0;0"
+        Me.pbNumero3.TextWrap = True
+        Me.pbNumero3.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'pbNumero2
+        '
+        Me.pbNumero2.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.pbNumero2.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.pbNumero2.BackColor = System.Drawing.SystemColors.Control
+        Me.pbNumero2.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero2.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero2.CornerRoundingLevel = "2;2;2;2"
+        Me.pbNumero2.CornerStyle = "2;2;2;2"
+        Me.pbNumero2.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.pbNumero2.DisabledFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero2.DisabledGradient = True
+        Me.pbNumero2.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero2.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero2.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero2.DownFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero2.DownForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero2.DownGradient = True
+        Me.pbNumero2.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.pbNumero2.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.pbNumero2.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.pbNumero2.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.pbNumero2.Font = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero2.ForeColor = System.Drawing.Color.White
+        Me.pbNumero2.Gradient = True
+        Me.pbNumero2.GradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero2.GradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero2.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.pbNumero2.ImageMargins = "4;3;6;6"
+        Me.pbNumero2.Location = New System.Drawing.Point(264, 270)
+        Me.pbNumero2.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero2.MouseInFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero2.MouseInForeColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(255, Byte))
+        Me.pbNumero2.MouseInGradient = True
+        Me.pbNumero2.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.pbNumero2.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.pbNumero2.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero2.Name = "pbNumero2"
+        Me.pbNumero2.ShowDefaultBorder = False
+        Me.pbNumero2.ShowFocusBorder = False
+        Me.pbNumero2.Size = New System.Drawing.Size(80, 64)
+        Me.pbNumero2.TabIndex = 245
+        Me.pbNumero2.Text = "2"
+        Me.pbNumero2.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.pbNumero2.TextMargins = "0;4;0;0"
+        Me.pbNumero2.TextWrap = True
+        Me.pbNumero2.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'pbNumero1
+        '
+        Me.pbNumero1.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.pbNumero1.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.pbNumero1.BackColor = System.Drawing.SystemColors.Control
+        Me.pbNumero1.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero1.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero1.CornerRoundingLevel = "2;2;2;2"
+        Me.pbNumero1.CornerStyle = "2;2;2;2"
+        Me.pbNumero1.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.pbNumero1.DisabledFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero1.DisabledGradient = True
+        Me.pbNumero1.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero1.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero1.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero1.DownFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero1.DownForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero1.DownGradient = True
+        Me.pbNumero1.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.pbNumero1.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.pbNumero1.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.pbNumero1.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.pbNumero1.Font = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero1.ForeColor = System.Drawing.Color.White
+        Me.pbNumero1.Gradient = True
+        Me.pbNumero1.GradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero1.GradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero1.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.pbNumero1.ImageMargins = "4;3;6;6"
+        Me.pbNumero1.Location = New System.Drawing.Point(176, 270)
+        Me.pbNumero1.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero1.MouseInFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero1.MouseInForeColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(255, Byte))
+        Me.pbNumero1.MouseInGradient = True
+        Me.pbNumero1.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.pbNumero1.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.pbNumero1.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero1.Name = "pbNumero1"
+        Me.pbNumero1.ShowDefaultBorder = False
+        Me.pbNumero1.ShowFocusBorder = False
+        Me.pbNumero1.Size = New System.Drawing.Size(80, 64)
+        Me.pbNumero1.TabIndex = 244
+        Me.pbNumero1.Text = "1"
+        Me.pbNumero1.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.pbNumero1.TextMargins = "0;4;0;0"
+        Me.pbNumero1.TextWrap = True
+        Me.pbNumero1.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'pbNumero6
+        '
+        Me.pbNumero6.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.pbNumero6.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.pbNumero6.BackColor = System.Drawing.SystemColors.Control
+        Me.pbNumero6.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero6.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero6.CornerRoundingLevel = "2;2;2;2"
+        Me.pbNumero6.CornerStyle = "2;2;2;2"
+        Me.pbNumero6.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.pbNumero6.DisabledFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero6.DisabledGradient = True
+        Me.pbNumero6.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero6.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero6.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero6.DownFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero6.DownForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero6.DownGradient = True
+        Me.pbNumero6.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.pbNumero6.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.pbNumero6.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.pbNumero6.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.pbNumero6.Font = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero6.ForeColor = System.Drawing.Color.White
+        Me.pbNumero6.Gradient = True
+        Me.pbNumero6.GradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero6.GradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero6.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.pbNumero6.ImageMargins = "4;3;6;6"
+        Me.pbNumero6.Location = New System.Drawing.Point(352, 199)
+        Me.pbNumero6.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero6.MouseInFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero6.MouseInForeColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(255, Byte))
+        Me.pbNumero6.MouseInGradient = True
+        Me.pbNumero6.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.pbNumero6.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.pbNumero6.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero6.Name = "pbNumero6"
+        Me.pbNumero6.ShowDefaultBorder = False
+        Me.pbNumero6.ShowFocusBorder = False
+        Me.pbNumero6.Size = New System.Drawing.Size(80, 64)
+        Me.pbNumero6.TabIndex = 249
+        Me.pbNumero6.Text = "6"
+        Me.pbNumero6.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.pbNumero6.TextMargins = "0;4;0;0"
+        Me.pbNumero6.TextWrap = True
+        Me.pbNumero6.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'pbNumero5
+        '
+        Me.pbNumero5.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.pbNumero5.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.pbNumero5.BackColor = System.Drawing.SystemColors.Control
+        Me.pbNumero5.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero5.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero5.CornerRoundingLevel = "2;2;2;2"
+        Me.pbNumero5.CornerStyle = "2;2;2;2"
+        Me.pbNumero5.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.pbNumero5.DisabledFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero5.DisabledGradient = True
+        Me.pbNumero5.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero5.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero5.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero5.DownFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero5.DownForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero5.DownGradient = True
+        Me.pbNumero5.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.pbNumero5.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.pbNumero5.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.pbNumero5.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.pbNumero5.Font = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero5.ForeColor = System.Drawing.Color.White
+        Me.pbNumero5.Gradient = True
+        Me.pbNumero5.GradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero5.GradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero5.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.pbNumero5.ImageMargins = "4;3;6;6"
+        Me.pbNumero5.Location = New System.Drawing.Point(264, 199)
+        Me.pbNumero5.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero5.MouseInFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero5.MouseInForeColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(255, Byte))
+        Me.pbNumero5.MouseInGradient = True
+        Me.pbNumero5.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.pbNumero5.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.pbNumero5.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero5.Name = "pbNumero5"
+        Me.pbNumero5.ShowDefaultBorder = False
+        Me.pbNumero5.ShowFocusBorder = False
+        Me.pbNumero5.Size = New System.Drawing.Size(80, 64)
+        Me.pbNumero5.TabIndex = 248
+        Me.pbNumero5.Text = "5"
+        Me.pbNumero5.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.pbNumero5.TextMargins = "0;4;0;0"
+        Me.pbNumero5.TextWrap = True
+        Me.pbNumero5.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'pbNumero8
+        '
+        Me.pbNumero8.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.pbNumero8.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.pbNumero8.BackColor = System.Drawing.SystemColors.Control
+        Me.pbNumero8.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero8.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero8.CornerRoundingLevel = "2;2;2;2"
+        Me.pbNumero8.CornerStyle = "2;2;2;2"
+        Me.pbNumero8.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.pbNumero8.DisabledFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero8.DisabledGradient = True
+        Me.pbNumero8.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero8.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero8.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero8.DownFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero8.DownForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero8.DownGradient = True
+        Me.pbNumero8.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.pbNumero8.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.pbNumero8.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.pbNumero8.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.pbNumero8.Font = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero8.ForeColor = System.Drawing.Color.White
+        Me.pbNumero8.Gradient = True
+        Me.pbNumero8.GradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero8.GradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero8.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.pbNumero8.ImageMargins = "4;3;6;6"
+        Me.pbNumero8.Location = New System.Drawing.Point(264, 126)
+        Me.pbNumero8.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero8.MouseInFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero8.MouseInForeColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(255, Byte))
+        Me.pbNumero8.MouseInGradient = True
+        Me.pbNumero8.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.pbNumero8.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.pbNumero8.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero8.Name = "pbNumero8"
+        Me.pbNumero8.ShowDefaultBorder = False
+        Me.pbNumero8.ShowFocusBorder = False
+        Me.pbNumero8.Size = New System.Drawing.Size(80, 64)
+        Me.pbNumero8.TabIndex = 251
+        Me.pbNumero8.Text = "8"
+        Me.pbNumero8.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.pbNumero8.TextMargins = "0;4;0;0"
+        Me.pbNumero8.TextWrap = True
+        Me.pbNumero8.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.ctsXPLunaScheme
+        '
+        'pbNumero7
+        '
+        Me.pbNumero7.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.pbNumero7.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.ctsNormal
+        Me.pbNumero7.BackColor = System.Drawing.SystemColors.Control
+        Me.pbNumero7.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero7.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero7.CornerRoundingLevel = "2;2;2;2"
+        Me.pbNumero7.CornerStyle = "2;2;2;2"
+        Me.pbNumero7.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.pbNumero7.DisabledFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero7.DisabledGradient = True
+        Me.pbNumero7.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero7.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero7.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero7.DownFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero7.DownForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero7.DownGradient = True
+        Me.pbNumero7.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.pbNumero7.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.pbNumero7.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.ctsHorizontal
+        Me.pbNumero7.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.ctsFlat
+        Me.pbNumero7.Font = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero7.ForeColor = System.Drawing.Color.White
+        Me.pbNumero7.Gradient = True
+        Me.pbNumero7.GradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero7.GradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero7.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.pbNumero7.ImageMargins = "4;3;6;6"
+        Me.pbNumero7.Location = New System.Drawing.Point(176, 126)
+        Me.pbNumero7.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero7.MouseInFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero7.MouseInForeColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(255, Byte))
+        Me.pbNumero7.MouseInGradient = True
+        Me.pbNumero7.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.pbNumero7.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.pbNumero7.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.ctsOfficeXP
+        Me.pbNumero7.Name = "pbNumero7"
+        Me.pbNumero7.ShowDefaultBorder = False
+        Me.pbNumero7.ShowFocusBorder = False
+        Me.pbNumero7.Size = New System.Drawing.Size(80, 64)
+    End Sub
+
+#End Region
+
+End Class

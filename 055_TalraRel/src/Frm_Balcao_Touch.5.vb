@@ -1,0 +1,733 @@
+Imports Util.BancoDados
+Imports Util.Parametros
+Imports Util.GerenciarException
+Imports Util.Enumeradores
+Imports Util.Funcoes
+Imports System.Data.SqlClient
+Imports Util.Printer
+Imports Util.Criptografia
+
+Partial Public Class Frm_Balcao_Touch
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart4()
+
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Frm_Balcao_Touch))
+
+        '
+        'pbNumero7
+        '
+        Me.pbNumero7.TabIndex = 250
+        Me.pbNumero7.Text = "7"
+        Me.pbNumero7.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.pbNumero7.TextMargins = "0;4;0;0"
+        Me.pbNumero7.TextWrap = True
+        Me.pbNumero7.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'pbNumero9
+        '
+        Me.pbNumero9.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.pbNumero9.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.pbNumero9.BackColor = System.Drawing.SystemColors.Control
+        Me.pbNumero9.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero9.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.pbNumero9.CornerRoundingLevel = "2;2;2;2"
+        Me.pbNumero9.CornerStyle = "2;2;2;2"
+        Me.pbNumero9.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.pbNumero9.DisabledFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero9.DisabledGradient = True
+        Me.pbNumero9.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero9.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero9.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero9.DownFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero9.DownForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.pbNumero9.DownGradient = True
+        Me.pbNumero9.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.pbNumero9.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.pbNumero9.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.pbNumero9.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.pbNumero9.Font = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero9.ForeColor = System.Drawing.Color.White
+        Me.pbNumero9.Gradient = True
+        Me.pbNumero9.GradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.pbNumero9.GradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.pbNumero9.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.pbNumero9.ImageMargins = "4;3;6;6"
+        Me.pbNumero9.Location = New System.Drawing.Point(352, 126)
+        Me.pbNumero9.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.pbNumero9.MouseInFont = New System.Drawing.Font("Arial", 36.0!, System.Drawing.FontStyle.Bold)
+        Me.pbNumero9.MouseInForeColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(255, Byte))
+        Me.pbNumero9.MouseInGradient = True
+        Me.pbNumero9.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.pbNumero9.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.pbNumero9.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.pbNumero9.Name = "pbNumero9"
+        Me.pbNumero9.ShowDefaultBorder = False
+        Me.pbNumero9.ShowFocusBorder = False
+        Me.pbNumero9.Size = New System.Drawing.Size(80, 64)
+        Me.pbNumero9.TabIndex = 252
+        Me.pbNumero9.Text = "9"
+        Me.pbNumero9.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.pbNumero9.TextMargins = "0;4;0;0"
+        Me.pbNumero9.TextWrap = True
+        Me.pbNumero9.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'PWBtGrupoDesce
+        '
+        Me.PWBtGrupoDesce.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtGrupoDesce.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtGrupoDesce.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtGrupoDesce.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupoDesce.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupoDesce.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtGrupoDesce.CornerStyle = "2;2;2;2"
+        Me.PWBtGrupoDesce.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtGrupoDesce.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PWBtGrupoDesce.DisabledGradient = True
+        Me.PWBtGrupoDesce.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupoDesce.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupoDesce.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupoDesce.DownFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PWBtGrupoDesce.DownGradient = True
+        Me.PWBtGrupoDesce.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PWBtGrupoDesce.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PWBtGrupoDesce.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBtGrupoDesce.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBtGrupoDesce.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtGrupoDesce.ForeColor = System.Drawing.Color.Navy
+        Me.PWBtGrupoDesce.Gradient = True
+        Me.PWBtGrupoDesce.GradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupoDesce.GradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupoDesce.Image = CType(resources.GetObject("PWBtGrupoDesce.Image"), System.Drawing.Image)
+        Me.PWBtGrupoDesce.Location = New System.Drawing.Point(534, 659)
+        Me.PWBtGrupoDesce.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupoDesce.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupoDesce.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupoDesce.MouseInGradient = True
+        Me.PWBtGrupoDesce.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PWBtGrupoDesce.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PWBtGrupoDesce.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupoDesce.Name = "PWBtGrupoDesce"
+        Me.PWBtGrupoDesce.ShowDefaultBorder = False
+        Me.PWBtGrupoDesce.ShowFocusBorder = False
+        Me.PWBtGrupoDesce.Size = New System.Drawing.Size(48, 64)
+        Me.PWBtGrupoDesce.TabIndex = 85
+        Me.PWBtGrupoDesce.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PWBtGrupoDesce.TextMargins = "0;0;0;0"
+        Me.PWBtGrupoDesce.TextWrap = True
+        Me.PWBtGrupoDesce.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'PWBtGrupoSobe
+        '
+        Me.PWBtGrupoSobe.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtGrupoSobe.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtGrupoSobe.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtGrupoSobe.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupoSobe.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupoSobe.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtGrupoSobe.CornerStyle = "2;2;2;2"
+        Me.PWBtGrupoSobe.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtGrupoSobe.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PWBtGrupoSobe.DisabledGradient = True
+        Me.PWBtGrupoSobe.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupoSobe.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupoSobe.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupoSobe.DownFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PWBtGrupoSobe.DownGradient = True
+        Me.PWBtGrupoSobe.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PWBtGrupoSobe.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PWBtGrupoSobe.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBtGrupoSobe.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBtGrupoSobe.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtGrupoSobe.ForeColor = System.Drawing.Color.Navy
+        Me.PWBtGrupoSobe.Gradient = True
+        Me.PWBtGrupoSobe.GradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupoSobe.GradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupoSobe.Image = CType(resources.GetObject("PWBtGrupoSobe.Image"), System.Drawing.Image)
+        Me.PWBtGrupoSobe.Location = New System.Drawing.Point(534, 587)
+        Me.PWBtGrupoSobe.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupoSobe.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupoSobe.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupoSobe.MouseInGradient = True
+        Me.PWBtGrupoSobe.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PWBtGrupoSobe.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PWBtGrupoSobe.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupoSobe.Name = "PWBtGrupoSobe"
+        Me.PWBtGrupoSobe.ShowDefaultBorder = False
+        Me.PWBtGrupoSobe.ShowFocusBorder = False
+        Me.PWBtGrupoSobe.Size = New System.Drawing.Size(48, 64)
+        Me.PWBtGrupoSobe.TabIndex = 77
+        Me.PWBtGrupoSobe.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PWBtGrupoSobe.TextMargins = "0;0;0;0"
+        Me.PWBtGrupoSobe.TextWrap = True
+        Me.PWBtGrupoSobe.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'PWBtTicketMedio
+        '
+        Me.PWBtTicketMedio.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtTicketMedio.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtTicketMedio.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtTicketMedio.BorderColor = System.Drawing.Color.FromArgb(CType(128, Byte), CType(128, Byte), CType(128, Byte))
+        Me.PWBtTicketMedio.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtTicketMedio.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtTicketMedio.CornerStyle = "2;2;2;2"
+        Me.PWBtTicketMedio.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtTicketMedio.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtTicketMedio.DisabledGradient = True
+        Me.PWBtTicketMedio.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(25, Byte), CType(25, Byte), CType(12, Byte))
+        Me.PWBtTicketMedio.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(70, Byte), CType(130, Byte), CType(180, Byte))
+        Me.PWBtTicketMedio.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtTicketMedio.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtTicketMedio.DownGradient = True
+        Me.PWBtTicketMedio.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(25, Byte), CType(25, Byte), CType(12, Byte))
+        Me.PWBtTicketMedio.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(70, Byte), CType(130, Byte), CType(180, Byte))
+        Me.PWBtTicketMedio.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBtTicketMedio.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBtTicketMedio.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtTicketMedio.ForeColor = System.Drawing.Color.LightYellow
+        Me.PWBtTicketMedio.Gradient = True
+        Me.PWBtTicketMedio.GradientColor1 = System.Drawing.Color.FromArgb(CType(25, Byte), CType(25, Byte), CType(12, Byte))
+        Me.PWBtTicketMedio.GradientColor2 = System.Drawing.Color.FromArgb(CType(70, Byte), CType(130, Byte), CType(180, Byte))
+        Me.PWBtTicketMedio.Location = New System.Drawing.Point(534, 55)
+        Me.PWBtTicketMedio.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(128, Byte), CType(128, Byte), CType(128, Byte))
+        Me.PWBtTicketMedio.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtTicketMedio.MouseInForeColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(224, Byte))
+        Me.PWBtTicketMedio.MouseInGradient = True
+        Me.PWBtTicketMedio.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(25, Byte), CType(25, Byte), CType(12, Byte))
+        Me.PWBtTicketMedio.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(70, Byte), CType(130, Byte), CType(180, Byte))
+        Me.PWBtTicketMedio.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtTicketMedio.Name = "PWBtTicketMedio"
+        Me.PWBtTicketMedio.ShowDefaultBorder = False
+        Me.PWBtTicketMedio.ShowFocusBorder = False
+        Me.PWBtTicketMedio.Size = New System.Drawing.Size(48, 58)
+        Me.PWBtTicketMedio.TabIndex = 7
+        Me.PWBtTicketMedio.Text = "Ticket Medio"
+        Me.PWBtTicketMedio.TextMargins = "0;0;0;0"
+        Me.PWBtTicketMedio.TextWrap = True
+        Me.PWBtTicketMedio.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdBlue
+        '
+        'PWBtNPessoas
+        '
+        Me.PWBtNPessoas.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtNPessoas.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtNPessoas.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtNPessoas.BorderColor = System.Drawing.Color.FromArgb(CType(128, Byte), CType(128, Byte), CType(128, Byte))
+        Me.PWBtNPessoas.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtNPessoas.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtNPessoas.CornerStyle = "2;2;2;2"
+        Me.PWBtNPessoas.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtNPessoas.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular)
+        Me.PWBtNPessoas.DisabledGradient = True
+        Me.PWBtNPessoas.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(25, Byte), CType(25, Byte), CType(12, Byte))
+        Me.PWBtNPessoas.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(70, Byte), CType(130, Byte), CType(180, Byte))
+        Me.PWBtNPessoas.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtNPessoas.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular)
+        Me.PWBtNPessoas.DownGradient = True
+        Me.PWBtNPessoas.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(25, Byte), CType(25, Byte), CType(12, Byte))
+        Me.PWBtNPessoas.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(70, Byte), CType(130, Byte), CType(180, Byte))
+        Me.PWBtNPessoas.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBtNPessoas.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBtNPessoas.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtNPessoas.ForeColor = System.Drawing.Color.LightYellow
+        Me.PWBtNPessoas.Gradient = True
+        Me.PWBtNPessoas.GradientColor1 = System.Drawing.Color.FromArgb(CType(25, Byte), CType(25, Byte), CType(12, Byte))
+        Me.PWBtNPessoas.GradientColor2 = System.Drawing.Color.FromArgb(CType(70, Byte), CType(130, Byte), CType(180, Byte))
+        Me.PWBtNPessoas.Location = New System.Drawing.Point(534, -10)
+        Me.PWBtNPessoas.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(128, Byte), CType(128, Byte), CType(128, Byte))
+        Me.PWBtNPessoas.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular)
+        Me.PWBtNPessoas.MouseInForeColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(224, Byte))
+        Me.PWBtNPessoas.MouseInGradient = True
+        Me.PWBtNPessoas.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(25, Byte), CType(25, Byte), CType(12, Byte))
+        Me.PWBtNPessoas.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(70, Byte), CType(130, Byte), CType(180, Byte))
+        Me.PWBtNPessoas.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtNPessoas.Name = "PWBtNPessoas"
+        Me.PWBtNPessoas.ShowDefaultBorder = False
+        Me.PWBtNPessoas.ShowFocusBorder = False
+        Me.PWBtNPessoas.Size = New System.Drawing.Size(48, 58)
+        Me.PWBtNPessoas.TabIndex = 260
+        Me.PWBtNPessoas.Text = "Pessoa"
+        Me.PWBtNPessoas.TextMargins = "0;0;0;0"
+        Me.PWBtNPessoas.TextWrap = True
+        Me.PWBtNPessoas.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdBlue
+        '
+        'PWBTProdutoDesce
+        '
+        Me.PWBTProdutoDesce.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBTProdutoDesce.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBTProdutoDesce.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBTProdutoDesce.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBTProdutoDesce.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBTProdutoDesce.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBTProdutoDesce.CornerStyle = "2;2;2;2"
+        Me.PWBTProdutoDesce.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBTProdutoDesce.DisabledFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PWBTProdutoDesce.DisabledGradient = True
+        Me.PWBTProdutoDesce.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.PWBTProdutoDesce.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.PWBTProdutoDesce.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBTProdutoDesce.DownFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PWBTProdutoDesce.DownGradient = True
+        Me.PWBTProdutoDesce.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PWBTProdutoDesce.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PWBTProdutoDesce.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBTProdutoDesce.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBTProdutoDesce.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBTProdutoDesce.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.PWBTProdutoDesce.Gradient = True
+        Me.PWBTProdutoDesce.GradientColor1 = System.Drawing.Color.FromArgb(CType(67, Byte), CType(97, Byte), CType(161, Byte))
+        Me.PWBTProdutoDesce.GradientColor2 = System.Drawing.Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))
+        Me.PWBTProdutoDesce.Image = CType(resources.GetObject("PWBTProdutoDesce.Image"), System.Drawing.Image)
+        Me.PWBTProdutoDesce.Location = New System.Drawing.Point(534, 342)
+        Me.PWBTProdutoDesce.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBTProdutoDesce.MouseInFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
+        Me.PWBTProdutoDesce.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBTProdutoDesce.MouseInGradient = True
+        Me.PWBTProdutoDesce.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PWBTProdutoDesce.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PWBTProdutoDesce.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBTProdutoDesce.Name = "PWBTProdutoDesce"
+        Me.PWBTProdutoDesce.ShowDefaultBorder = False
+        Me.PWBTProdutoDesce.ShowFocusBorder = False
+        Me.PWBTProdutoDesce.Size = New System.Drawing.Size(48, 64)
+        Me.PWBTProdutoDesce.TabIndex = 45
+        Me.PWBTProdutoDesce.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PWBTProdutoDesce.TextMargins = "0;0;0;0"
+        Me.PWBTProdutoDesce.TextWrap = True
+        Me.PWBTProdutoDesce.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'PWBtGrupo11
+        '
+        Me.PWBtGrupo11.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtGrupo11.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtGrupo11.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtGrupo11.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo11.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo11.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtGrupo11.CornerStyle = "2;2;2;2"
+        Me.PWBtGrupo11.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtGrupo11.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo11.DisabledGradient = True
+        Me.PWBtGrupo11.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo11.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo11.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo11.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo11.DownGradient = True
+        Me.PWBtGrupo11.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PWBtGrupo11.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PWBtGrupo11.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBtGrupo11.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBtGrupo11.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtGrupo11.ForeColor = System.Drawing.Color.Navy
+        Me.PWBtGrupo11.Gradient = True
+        Me.PWBtGrupo11.GradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo11.GradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo11.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PWBtGrupo11.ImageMargins = "4;3;6;6"
+        Me.PWBtGrupo11.Location = New System.Drawing.Point(362, 659)
+        Me.PWBtGrupo11.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo11.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo11.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo11.MouseInGradient = True
+        Me.PWBtGrupo11.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PWBtGrupo11.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PWBtGrupo11.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo11.Name = "PWBtGrupo11"
+        Me.PWBtGrupo11.ShowDefaultBorder = False
+        Me.PWBtGrupo11.ShowFocusBorder = False
+        Me.PWBtGrupo11.Size = New System.Drawing.Size(80, 64)
+        Me.PWBtGrupo11.TabIndex = 81
+        Me.PWBtGrupo11.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PWBtGrupo11.TextMargins = "0;0;0;0"
+        Me.PWBtGrupo11.TextWrap = True
+        Me.PWBtGrupo11.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'PWBtGrupo10
+        '
+        Me.PWBtGrupo10.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtGrupo10.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtGrupo10.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtGrupo10.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo10.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo10.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtGrupo10.CornerStyle = "2;2;2;2"
+        Me.PWBtGrupo10.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtGrupo10.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo10.DisabledGradient = True
+        Me.PWBtGrupo10.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo10.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo10.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo10.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo10.DownGradient = True
+        Me.PWBtGrupo10.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PWBtGrupo10.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PWBtGrupo10.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBtGrupo10.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBtGrupo10.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtGrupo10.ForeColor = System.Drawing.Color.Navy
+        Me.PWBtGrupo10.Gradient = True
+        Me.PWBtGrupo10.GradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo10.GradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo10.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PWBtGrupo10.ImageMargins = "4;3;6;6"
+        Me.PWBtGrupo10.Location = New System.Drawing.Point(278, 659)
+        Me.PWBtGrupo10.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo10.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo10.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo10.MouseInGradient = True
+        Me.PWBtGrupo10.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PWBtGrupo10.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PWBtGrupo10.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo10.Name = "PWBtGrupo10"
+        Me.PWBtGrupo10.ShowDefaultBorder = False
+        Me.PWBtGrupo10.ShowFocusBorder = False
+        Me.PWBtGrupo10.Size = New System.Drawing.Size(80, 64)
+        Me.PWBtGrupo10.TabIndex = 80
+        Me.PWBtGrupo10.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PWBtGrupo10.TextMargins = "0;0;0;0"
+        Me.PWBtGrupo10.TextWrap = True
+        Me.PWBtGrupo10.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'PWBtGrupo9
+        '
+        Me.PWBtGrupo9.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtGrupo9.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtGrupo9.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtGrupo9.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo9.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo9.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtGrupo9.CornerStyle = "2;2;2;2"
+        Me.PWBtGrupo9.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtGrupo9.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo9.DisabledGradient = True
+        Me.PWBtGrupo9.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo9.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo9.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo9.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo9.DownGradient = True
+        Me.PWBtGrupo9.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PWBtGrupo9.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PWBtGrupo9.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBtGrupo9.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBtGrupo9.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtGrupo9.ForeColor = System.Drawing.Color.Navy
+        Me.PWBtGrupo9.Gradient = True
+        Me.PWBtGrupo9.GradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo9.GradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo9.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PWBtGrupo9.ImageMargins = "4;3;6;6"
+        Me.PWBtGrupo9.Location = New System.Drawing.Point(194, 659)
+        Me.PWBtGrupo9.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo9.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo9.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo9.MouseInGradient = True
+        Me.PWBtGrupo9.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PWBtGrupo9.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PWBtGrupo9.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo9.Name = "PWBtGrupo9"
+        Me.PWBtGrupo9.ShowDefaultBorder = False
+        Me.PWBtGrupo9.ShowFocusBorder = False
+        Me.PWBtGrupo9.Size = New System.Drawing.Size(80, 64)
+        Me.PWBtGrupo9.TabIndex = 79
+        Me.PWBtGrupo9.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PWBtGrupo9.TextMargins = "0;0;0;0"
+        Me.PWBtGrupo9.TextWrap = True
+        Me.PWBtGrupo9.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'PWBtGrupo8
+        '
+        Me.PWBtGrupo8.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtGrupo8.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtGrupo8.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtGrupo8.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo8.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo8.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtGrupo8.CornerStyle = "2;2;2;2"
+        Me.PWBtGrupo8.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtGrupo8.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo8.DisabledGradient = True
+        Me.PWBtGrupo8.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo8.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo8.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo8.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo8.DownGradient = True
+        Me.PWBtGrupo8.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PWBtGrupo8.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PWBtGrupo8.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBtGrupo8.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBtGrupo8.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtGrupo8.ForeColor = System.Drawing.Color.Navy
+        Me.PWBtGrupo8.Gradient = True
+        Me.PWBtGrupo8.GradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo8.GradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo8.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PWBtGrupo8.ImageMargins = "4;3;6;6"
+        Me.PWBtGrupo8.Location = New System.Drawing.Point(110, 659)
+        Me.PWBtGrupo8.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo8.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo8.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo8.MouseInGradient = True
+        Me.PWBtGrupo8.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PWBtGrupo8.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PWBtGrupo8.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo8.Name = "PWBtGrupo8"
+        Me.PWBtGrupo8.ShowDefaultBorder = False
+        Me.PWBtGrupo8.ShowFocusBorder = False
+        Me.PWBtGrupo8.Size = New System.Drawing.Size(80, 64)
+        Me.PWBtGrupo8.TabIndex = 78
+        Me.PWBtGrupo8.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PWBtGrupo8.TextMargins = "0;0;0;0"
+        Me.PWBtGrupo8.TextWrap = True
+        Me.PWBtGrupo8.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'PWBtGrupo7
+        '
+        Me.PWBtGrupo7.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtGrupo7.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtGrupo7.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtGrupo7.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo7.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo7.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtGrupo7.CornerStyle = "2;2;2;2"
+        Me.PWBtGrupo7.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtGrupo7.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo7.DisabledGradient = True
+        Me.PWBtGrupo7.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo7.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo7.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo7.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo7.DownGradient = True
+        Me.PWBtGrupo7.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PWBtGrupo7.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PWBtGrupo7.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBtGrupo7.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBtGrupo7.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtGrupo7.ForeColor = System.Drawing.Color.Navy
+        Me.PWBtGrupo7.Gradient = True
+        Me.PWBtGrupo7.GradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo7.GradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo7.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PWBtGrupo7.ImageMargins = "4;3;6;6"
+        Me.PWBtGrupo7.Location = New System.Drawing.Point(26, 659)
+        Me.PWBtGrupo7.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo7.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo7.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo7.MouseInGradient = True
+        Me.PWBtGrupo7.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PWBtGrupo7.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PWBtGrupo7.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo7.Name = "PWBtGrupo7"
+        Me.PWBtGrupo7.ShowDefaultBorder = False
+        Me.PWBtGrupo7.ShowFocusBorder = False
+        Me.PWBtGrupo7.Size = New System.Drawing.Size(80, 64)
+        Me.PWBtGrupo7.TabIndex = 76
+        Me.PWBtGrupo7.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PWBtGrupo7.TextMargins = "0;0;0;0"
+        Me.PWBtGrupo7.TextWrap = True
+        Me.PWBtGrupo7.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'PWBtGrupo6
+        '
+        Me.PWBtGrupo6.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtGrupo6.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtGrupo6.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtGrupo6.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo6.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo6.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtGrupo6.CornerStyle = "2;2;2;2"
+        Me.PWBtGrupo6.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtGrupo6.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo6.DisabledGradient = True
+        Me.PWBtGrupo6.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo6.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo6.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo6.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo6.DownGradient = True
+        Me.PWBtGrupo6.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PWBtGrupo6.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PWBtGrupo6.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBtGrupo6.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBtGrupo6.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtGrupo6.ForeColor = System.Drawing.Color.Navy
+        Me.PWBtGrupo6.Gradient = True
+        Me.PWBtGrupo6.GradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo6.GradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo6.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PWBtGrupo6.ImageMargins = "4;3;6;6"
+        Me.PWBtGrupo6.Location = New System.Drawing.Point(446, 587)
+        Me.PWBtGrupo6.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo6.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo6.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo6.MouseInGradient = True
+        Me.PWBtGrupo6.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PWBtGrupo6.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PWBtGrupo6.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo6.Name = "PWBtGrupo6"
+        Me.PWBtGrupo6.ShowDefaultBorder = False
+        Me.PWBtGrupo6.ShowFocusBorder = False
+        Me.PWBtGrupo6.Size = New System.Drawing.Size(80, 64)
+        Me.PWBtGrupo6.TabIndex = 75
+        Me.PWBtGrupo6.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PWBtGrupo6.TextMargins = "0;0;0;0"
+        Me.PWBtGrupo6.TextWrap = True
+        Me.PWBtGrupo6.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'PWBtGrupo5
+        '
+        Me.PWBtGrupo5.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtGrupo5.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtGrupo5.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtGrupo5.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo5.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo5.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtGrupo5.CornerStyle = "2;2;2;2"
+        Me.PWBtGrupo5.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtGrupo5.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo5.DisabledGradient = True
+        Me.PWBtGrupo5.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo5.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo5.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo5.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo5.DownGradient = True
+        Me.PWBtGrupo5.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PWBtGrupo5.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PWBtGrupo5.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBtGrupo5.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBtGrupo5.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtGrupo5.ForeColor = System.Drawing.Color.Navy
+        Me.PWBtGrupo5.Gradient = True
+        Me.PWBtGrupo5.GradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo5.GradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo5.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PWBtGrupo5.ImageMargins = "4;3;6;6"
+        Me.PWBtGrupo5.Location = New System.Drawing.Point(362, 587)
+        Me.PWBtGrupo5.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo5.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo5.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo5.MouseInGradient = True
+        Me.PWBtGrupo5.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PWBtGrupo5.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PWBtGrupo5.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo5.Name = "PWBtGrupo5"
+        Me.PWBtGrupo5.ShowDefaultBorder = False
+        Me.PWBtGrupo5.ShowFocusBorder = False
+        Me.PWBtGrupo5.Size = New System.Drawing.Size(80, 64)
+        Me.PWBtGrupo5.TabIndex = 74
+        Me.PWBtGrupo5.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PWBtGrupo5.TextMargins = "0;0;0;0"
+        Me.PWBtGrupo5.TextWrap = True
+        Me.PWBtGrupo5.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'PWBtGrupo4
+        '
+        Me.PWBtGrupo4.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtGrupo4.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtGrupo4.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtGrupo4.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo4.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo4.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtGrupo4.CornerStyle = "2;2;2;2"
+        Me.PWBtGrupo4.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtGrupo4.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo4.DisabledGradient = True
+        Me.PWBtGrupo4.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo4.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo4.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo4.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo4.DownGradient = True
+        Me.PWBtGrupo4.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PWBtGrupo4.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PWBtGrupo4.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBtGrupo4.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBtGrupo4.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtGrupo4.ForeColor = System.Drawing.Color.Navy
+        Me.PWBtGrupo4.Gradient = True
+        Me.PWBtGrupo4.GradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo4.GradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo4.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PWBtGrupo4.ImageMargins = "4;3;6;6"
+        Me.PWBtGrupo4.Location = New System.Drawing.Point(278, 587)
+        Me.PWBtGrupo4.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo4.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo4.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo4.MouseInGradient = True
+        Me.PWBtGrupo4.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PWBtGrupo4.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PWBtGrupo4.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo4.Name = "PWBtGrupo4"
+        Me.PWBtGrupo4.ShowDefaultBorder = False
+        Me.PWBtGrupo4.ShowFocusBorder = False
+        Me.PWBtGrupo4.Size = New System.Drawing.Size(80, 64)
+        Me.PWBtGrupo4.TabIndex = 73
+        Me.PWBtGrupo4.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PWBtGrupo4.TextMargins = "0;0;0;0"
+        Me.PWBtGrupo4.TextWrap = True
+        Me.PWBtGrupo4.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'PWBtGrupo3
+        '
+        Me.PWBtGrupo3.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtGrupo3.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtGrupo3.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtGrupo3.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo3.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo3.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtGrupo3.CornerStyle = "2;2;2;2"
+        Me.PWBtGrupo3.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtGrupo3.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo3.DisabledGradient = True
+        Me.PWBtGrupo3.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo3.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo3.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo3.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo3.DownGradient = True
+        Me.PWBtGrupo3.DownGradientColor1 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(218, Byte), CType(124, Byte))
+        Me.PWBtGrupo3.DownGradientColor2 = System.Drawing.Color.FromArgb(CType(232, Byte), CType(127, Byte), CType(8, Byte))
+        Me.PWBtGrupo3.DownGradientStyleVariant = Pelvatra.PowerTouch.PowerButtonEnum.asdGradientStyleVariant.asdSunken
+        Me.PWBtGrupo3.FlatStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdFlatStyle.asdStandard
+        Me.PWBtGrupo3.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PWBtGrupo3.ForeColor = System.Drawing.Color.Navy
+        Me.PWBtGrupo3.Gradient = True
+        Me.PWBtGrupo3.GradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo3.GradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo3.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.PWBtGrupo3.ImageMargins = "4;3;6;6"
+        Me.PWBtGrupo3.Location = New System.Drawing.Point(194, 587)
+        Me.PWBtGrupo3.MouseInBorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo3.MouseInFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo3.MouseInForeColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo3.MouseInGradient = True
+        Me.PWBtGrupo3.MouseInGradientColor1 = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(220, Byte))
+        Me.PWBtGrupo3.MouseInGradientColor2 = System.Drawing.Color.FromArgb(CType(247, Byte), CType(192, Byte), CType(91, Byte))
+        Me.PWBtGrupo3.MouseInSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo3.Name = "PWBtGrupo3"
+        Me.PWBtGrupo3.ShowDefaultBorder = False
+        Me.PWBtGrupo3.ShowFocusBorder = False
+        Me.PWBtGrupo3.Size = New System.Drawing.Size(80, 64)
+        Me.PWBtGrupo3.TabIndex = 72
+        Me.PWBtGrupo3.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.PWBtGrupo3.TextMargins = "0;0;0;0"
+        Me.PWBtGrupo3.TextWrap = True
+        Me.PWBtGrupo3.XPColorScheme = Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme.asdOlive
+        '
+        'PWBtGrupo2
+        '
+        Me.PWBtGrupo2.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.PWBtGrupo2.AppearanceStyle = Pelvatra.PowerTouch.PowerButtonEnum.asdAppearanceStyle.asdSplitButton
+        Me.PWBtGrupo2.BackColor = System.Drawing.SystemColors.Control
+        Me.PWBtGrupo2.BorderColor = System.Drawing.Color.FromArgb(CType(105, Byte), CType(105, Byte), CType(105, Byte))
+        Me.PWBtGrupo2.ClickSound = Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound.asdWave
+        Me.PWBtGrupo2.CornerRoundingLevel = "2;2;2;2"
+        Me.PWBtGrupo2.CornerStyle = "2;2;2;2"
+        Me.PWBtGrupo2.DisabledBorderColor = System.Drawing.Color.FromArgb(CType(11, Byte), CType(0, Byte), CType(0, Byte))
+        Me.PWBtGrupo2.DisabledFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.PWBtGrupo2.DisabledGradient = True
+        Me.PWBtGrupo2.DisabledGradientColor1 = System.Drawing.Color.FromArgb(CType(210, Byte), CType(105, Byte), CType(30, Byte))
+        Me.PWBtGrupo2.DisabledGradientColor2 = System.Drawing.Color.FromArgb(CType(240, Byte), CType(230, Byte), CType(140, Byte))
+        Me.PWBtGrupo2.DownBorderColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(128, Byte))
+        Me.PWBtGrupo2.DownFont = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+    End Sub
+#End Region
+
+End Class

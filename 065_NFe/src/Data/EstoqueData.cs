@@ -1,0 +1,31 @@
+namespace NFe.Data
+{
+    using System;
+    using System.Collections.Generic;
+    using NFe.Util;
+
+    using ClassesSelleRioNet.Configuracoes;
+    using EmissorEletronico.Common;
+
+    public class EstoqueData
+    {
+
+        /// <summary>
+        /// Each item is passed on separately, with no transaction around the loop, so a failure
+        /// partway leaves the earlier items already moved.
+        /// </summary>
+        public void Movimentar(List<ItemNotaFiscalEletronicaDTO> _listaProdutos, NFe.Enum.TipoMovimentacaoEstoque _tipoMovimentacaoEstoque)
+        {
+            foreach (var item in _listaProdutos)
+            {
+                // An enum value of 0 sends the quantity negated and any other value sends it
+                // unchanged. For example, a quantity of 2.5 with value 0 is sent as "-2.5".
+                SessionSelleRio.ComCLS.VerificaBaixaEstoque(Config.ConexaoDados.ToString(),
+                    false, item.Produto.Codigo.ToString(), (item.Quantidade * ((int)_tipoMovimentacaoEstoque == 0 ? -1 : 1)).ToString(), string.Empty, string.Empty,
+                            SessionSelleRio.CodigoLojaSelecionada.ToString(), false, false, DateTime.Now.ToShortDateString().ToString(), false, false, false, false, false, true);
+            }
+
+        }
+
+    }
+}

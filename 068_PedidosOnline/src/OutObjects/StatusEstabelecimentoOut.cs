@@ -1,0 +1,7 @@
+namespace PedidosOnline.OutObjects
+{
+    public class StatusEstabelecimentoOut : BaseOut
+    {
+        public bool Online { get; set; }
+    }
+}

@@ -1,0 +1,9 @@
+using PedidosOnline.Enum;
+
+namespace PedidosOnline.OutObjects
+{
+    public class StatusPedidoOut : BaseOut
+    {
+        public StatusPedidoEnum Status { get; set; }
+    }
+}
