@@ -1,0 +1,199 @@
+/* Stand-in for the Windows kernel32.dll functions the suite declares (INI profile API, Sleep,
+   GetCurrentProcess). Paths come as Windows paths: backslashes become slashes, so
+   C:\Ms\X\x.ini is the relative path C:/Ms/X/x.ini under the program's working folder. */
+#include <ctype.h>
+#include <stdio.h>
+#include <stdlib.h>
+#include <string.h>
+#include <strings.h>
+#include <unistd.h>
+
+#define MAXLINES 8192
+
+static char *unix_path(const char *file)
+{
+    char *p = strdup(file ? file : "");
+    for (char *c = p; *c; c++)
+        if (*c == '\\') *c = '/';
+    return p;
+}
+
+static char *trim(char *s)
+{
+    while (isspace((unsigned char)*s)) s++;
+    char *e = s + strlen(s);
+    while (e > s && isspace((unsigned char)e[-1])) *--e = 0;
+    return s;
+}
+
+/* Reads the file as lines; returns the count or -1 when it does not exist. */
+static int read_lines(const char *path, char **lines)
+{
+    FILE *f = fopen(path, "r");
+    if (!f) return -1;
+    char buf[4096];
+    int n = 0;
+    while (n < MAXLINES && fgets(buf, sizeof buf, f)) {
+        buf[strcspn(buf, "\r\n")] = 0;
+        lines[n++] = strdup(buf);
+    }
+    fclose(f);
+    return n;
+}
+
+static void free_lines(char **lines, int n)
+{
+    for (int i = 0; i < n; i++) free(lines[i]);
+}
+
+/* Section header name of a line, or NULL. */
+static int is_section(const char *line, const char *name)
+{
+    char tmp[4096];
+    snprintf(tmp, sizeof tmp, "%s", line);
+    char *t = trim(tmp);
+    if (*t != '[') return 0;
+    char *end = strchr(t, ']');
+    if (!end) return 0;
+    *end = 0;
+    return name == NULL || strcasecmp(trim(t + 1), name) == 0;
+}
+
+/* Key of a line (copied into out), 1 when the line is key=value. */
+static int line_key(const char *line, char *out, size_t size)
+{
+    const char *eq = strchr(line, '=');
+    if (!eq || line[0] == ';') return 0;
+    char tmp[4096];
+    snprintf(tmp, sizeof tmp, "%.*s", (int)(eq - line), line);
+    snprintf(out, size, "%s", trim(tmp));
+    return 1;
+}
+
+/* Copies a list of strings, each ended by a NUL, the list ended by a second NUL. */
+static int copy_list(char **items, int count, char *buf, int size)
+{
+    if (size < 2) { if (size > 0) buf[0] = 0; return 0; }
+    int pos = 0;
+    for (int i = 0; i < count; i++) {
+        int len = strlen(items[i]);
+        if (pos + len + 2 > size) {
+            len = size - pos - 2;
+            if (len > 0) { memcpy(buf + pos, items[i], len); pos += len; buf[pos++] = 0; }
+            buf[pos] = 0;
+            return size - 2;
+        }
+        memcpy(buf + pos, items[i], len + 1);
+        pos += len + 1;
+    }
+    buf[pos] = 0;
+    if (pos == 0) buf[1] = 0;
+    return pos;
+}
+
+int GetPrivateProfileStringA(const char *section, const char *key, const char *def,
+                             char *buf, int size, const char *file)
+{
+    char *path = unix_path(file);
+    char **lines = malloc(sizeof(char *) * MAXLINES);
+    int n = read_lines(path, lines);
+    free(path);
+    char *items[MAXLINES];
+    int count = 0, result = -1;
+    int in = 0;
+    char k[4096];
+    for (int i = 0; i < n && result < 0; i++) {
+        char *t = lines[i];
+        if (is_section(t, NULL)) {
+            in = section && is_section(t, section);
+            if (!section) {
+                char tmp[4096];
+                snprintf(tmp, sizeof tmp, "%s", t);
+                char *s = trim(tmp) + 1;
+                *strchr(s, ']') = 0;
+                items[count++] = strdup(trim(s));
+            }
+            continue;
+        }
+        if (!in || !line_key(t, k, sizeof k)) continue;
+        if (!key) { items[count++] = strdup(k); continue; }
+        if (strcasecmp(k, key) == 0) {
+            char *v = trim(strchr(t, '=') + 1);
+            int len = strlen(v);
+            if (len >= 2 && (v[0] == '"' || v[0] == '\'') && v[len - 1] == v[0]) { v[len - 1] = 0; v++; }
+            snprintf(buf, size, "%s", v);
+            result = strlen(buf);
+        }
+    }
+    if (n > 0) free_lines(lines, n);
+    free(lines);
+    if (!section || !key) {
+        int r = copy_list(items, count, buf, size);
+        for (int i = 0; i < count; i++) free(items[i]);
+        return r;
+    }
+    if (result < 0) {
+        char tmp[4096];
+        snprintf(tmp, sizeof tmp, "%s", def ? def : "");
+        snprintf(buf, size, "%s", trim(tmp));
+        result = strlen(buf);
+    }
+    return result;
+}
+
+unsigned int GetPrivateProfileIntA(const char *section, const char *key, int def, const char *file)
+{
+    char buf[256];
+    GetPrivateProfileStringA(section, key, "", buf, sizeof buf, file);
+    if (!buf[0]) return def;
+    return (unsigned int)strtol(buf, NULL, 10);
+}
+
+/* Writes key=value in section, making the file and the section where they are missing;
+   a NULL value deletes the key, a NULL key deletes the section. */
+int WritePrivateProfileStringA(const char *section, const char *key, const char *value, const char *file)
+{
+    if (!section) return 1; /* a flush of the cache: nothing is cached here */
+    char *path = unix_path(file);
+    char **lines = malloc(sizeof(char *) * MAXLINES);
+    int n = read_lines(path, lines);
+    if (n < 0) n = 0;
+    int start = -1, end = n, found = -1, last = -1;
+    char k[4096];
+    for (int i = 0; i < n; i++) {
+        if (is_section(lines[i], NULL)) {
+            if (start >= 0) { end = i; break; }
+            if (is_section(lines[i], section)) start = last = i;
+        } else if (start >= 0) {
+            if (trim(lines[i])[0]) last = i;
+            if (key && found < 0 && line_key(lines[i], k, sizeof k) && strcasecmp(k, key) == 0) found = i;
+        }
+    }
+    FILE *f = fopen(path, "w");
+    free(path);
+    if (!f) { free_lines(lines, n); free(lines); return 0; }
+    for (int i = 0; i < n; i++) {
+        if (start >= 0 && !key && i >= start && i < end) continue;
+        if (i == found) {
+            if (value) fprintf(f, "%s=%s\r\n", key, value);
+            continue;
+        }
+        fprintf(f, "%s\r\n", lines[i]);
+        if (i == last && found < 0 && key && value) fprintf(f, "%s=%s\r\n", key, value);
+    }
+    if (start < 0 && key && value) fprintf(f, "[%s]\r\n%s=%s\r\n", section, key, value);
+    fclose(f);
+    free_lines(lines, n);
+    free(lines);
+    return 1;
+}
+
+void Sleep(unsigned int ms)
+{
+    usleep((useconds_t)ms * 1000);
+}
+
+int GetCurrentProcess(void)
+{
+    return -1; /* the pseudo handle Windows gives for the calling process */
+}
