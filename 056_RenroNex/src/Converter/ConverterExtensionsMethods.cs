@@ -1,10 +1,10 @@
-using RenroNex.Extensions;
+using RenroNex.Converter;
 using System;
 using System.Data;
 using System.Linq;
 using System.Text;
 
-namespace RenroNex.Converter
+namespace RenroNex.Extensions
 {
     /// <summary>
     /// Conversions from database or text values with defaults for null, DBNull and empty, plus
@@ -448,7 +448,10 @@ namespace RenroNex.Converter
 
         }
     }
+}
 
+namespace RenroNex.Converter
+{
     /// <summary>
     /// Field kinds accepted by SetPadraoSped; any other value gives an empty string.
     /// </summary>
