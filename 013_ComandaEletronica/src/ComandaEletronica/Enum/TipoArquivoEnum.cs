@@ -35,7 +35,17 @@ namespace ComandaEletronica.Enum
         Configuracoes, 
         Setor, 
         Adicionais, 
-        FormasPagamento
+        FormasPagamento,
 
+        // Other names callers use for the same files.
+        PLU = Estoque,
+        Funcionario = Funcionarios,
+        SubGrupo = Subgrupos,
+        ObservacaoSubgrupo = ObsSub,
+        ObservacoesSubgrupo = ObsSub,
+        Setores = Setor,
+        SetoresImpressaoRF = Setor,
+        Adicional = Adicionais,
+        MotivoCancelamento = Motivo
     }
 }
