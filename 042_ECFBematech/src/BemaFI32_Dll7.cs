@@ -6,7 +6,7 @@ namespace ECF.Bematech
     /// P/Invoke declarations for the fiscal printer driver; each returns the driver's int status
     /// code, and the string parameters are the buffers the driver writes its answers into.
     /// </summary>
-    public class BemaFI32_Dll7
+    public class BemaFI32
     {
         /// <summary>
         /// LPTStr here and on Bematech_FI_CNPJMFD resolves to ANSI under the default CharSet,
@@ -25,5 +25,7 @@ namespace ECF.Bematech
         /// </summary>
         [DllImport("BemaFi32.dll")]
         public static extern int Bematech_FI_GrandeTotal([MarshalAs(UnmanagedType.LPStr)] String GrandeTotal);
+        [DllImport("BemaFi32.dll")]
+        public static extern int Bematech_FI_ModeloImpressora([MarshalAs(UnmanagedType.LPStr)] String Modelo);
     }
 }
