@@ -1,0 +1,17 @@
+namespace DevExpress.UserSkins {
+    using System.Windows.Forms;
+    using DevExpress.Skins;
+    using DevExpress.LookAndFeel;
+    using DevExpress.UserSkins;
+
+    public class FcamaraMisterChefSkindefault {
+        public FcamaraMisterChefSkindefault() {
+        }
+        public string[] SkinInfo1 {
+            get {
+                // Element 0 is the theme name, element 1 its resource prefix.
+                return new string[]{"FcamaraMisterChefSkindefault", "fcamaramisterchefskindefault."};
+            }
+        }
+    }
+}
