@@ -36,16 +36,14 @@ namespace ComandaEletronica.Enum
         Setor, 
         Adicionais, 
         FormasPagamento,
-
-        // Other names callers use for the same files.
-        PLU = Estoque,
-        Funcionario = Funcionarios,
-        SubGrupo = Subgrupos,
-        ObservacaoSubgrupo = ObsSub,
-        ObservacoesSubgrupo = ObsSub,
-        Setores = Setor,
-        SetoresImpressaoRF = Setor,
-        Adicional = Adicionais,
-        MotivoCancelamento = Motivo
+        PLU,
+        Funcionario,
+        SubGrupo,
+        ObservacaoSubgrupo,
+        ObservacoesSubgrupo,
+        Setores,
+        SetoresImpressaoRF,
+        Adicional,
+        MotivoCancelamento
     }
 }
