@@ -1,5 +1,6 @@
 using System;
 using System.Collections.Generic;
+using System.ComponentModel;
 using System.Globalization;
 
 namespace RenroNex.Extensions
@@ -30,6 +31,60 @@ namespace RenroNex.Extensions
                 return retorno;
 
             return null;
+        }
+
+        /// <summary>
+        /// Null or text that is no number gives null.
+        /// </summary>
+        public static decimal? ToDecimalNullable(this string value)
+        {
+            decimal retorno;
+            if (decimal.TryParse(value, out retorno))
+                return retorno;
+
+            return null;
+        }
+
+        /// <summary>
+        /// Zero, null or text that is no number gives null.
+        /// </summary>
+        public static decimal? ToDecimalNullableIfZero(this string value)
+        {
+            decimal? retorno = value.ToDecimalNullable();
+            return retorno == 0 ? null : retorno;
+        }
+
+        public static decimal GetDefaultIfNullable(this decimal? value)
+        {
+            return value ?? 0M;
+        }
+
+        public static string ToStringEmptyIfNullable(this decimal? value, string format)
+        {
+            return value == null ? string.Empty : value.Value.ToString(format);
+        }
+
+        public static string ToStringEmptyIfZero(this decimal value)
+        {
+            return value == 0 ? string.Empty : value.ToString();
+        }
+
+        /// <summary>
+        /// 14 digits become 12.345.678/9012-34; text that does not fit the mask is returned as it came.
+        /// </summary>
+        public static string StringToCNPJ(this string str)
+        {
+            var mask = new MaskedTextProvider("00\\.000\\.000/0000-00");
+            return mask.Set(str) ? mask.ToString() : str;
+        }
+
+        /// <summary>
+        /// 11 digits become 123.456.789-01; text that does not fit the mask is returned as it came.
+        /// </summary>
+        public static string StringToCPF(this string str)
+        {
+            var mask = new MaskedTextProvider("000\\.000\\.000-00");
+            return mask.Set(str) ? mask.ToString() : str;
         }
 
         /// <summary>
@@ -81,6 +136,19 @@ namespace RenroNex.Extensions
             }
 
             return null;
+        }
+    }
+
+    public static class EnumExtensionMethods
+    {
+        /// <summary>
+        /// The text of the member's [Description], or the member's name when it has none.
+        /// </summary>
+        public static string GetEnumDescription(this System.Enum value)
+        {
+            var campo = value.GetType().GetField(value.ToString());
+            var atributos = (DescriptionAttribute[])campo.GetCustomAttributes(typeof(DescriptionAttribute), false);
+            return atributos.Length > 0 ? atributos[0].Description : value.ToString();
         }
     }
 }
