@@ -1,0 +1,123 @@
+// Stands in for SQL Server's catalogue: sysobjects, syscolumns, master..sysdatabases/sysaltfiles,
+// INFORMATION_SCHEMA views, OBJECT_ID, OBJECTPROPERTY and COLUMNPROPERTY, written as queries over
+// MariaDB's information_schema and the stand-in's own table of procedures (tds.procedimentos).
+// Object ids are a hash of database and name; tables keep their T-SQL name in their comment.
+using Microsoft.SqlServer.TransactSql.ScriptDom;
+
+namespace SqlServer;
+
+static class Catalogo
+{
+    public static string Oid(string nome, string banco) => $"(CRC32(LOWER(CONCAT({banco}, '.', {nome}))) & 2147483647)";
+
+    const string Ocultos = "('information_schema','performance_schema','mysql','sys','tds')";
+    static string NomeTabela(string t) => $"IF({t}.table_type = 'BASE TABLE' AND {t}.table_comment <> '', {t}.table_comment, {t}.table_name)";
+    static string NomeRestricao(string c, string t) => $"IF({c} = 'PRIMARY', CONCAT('PK_', {t}), {c})";
+
+    public static string SysObjects(string b = "DATABASE()") =>
+        $"(SELECT {Oid("t.table_name", b)} AS id, {NomeTabela("t")} AS name, IF(t.table_type = 'VIEW', 'V', 'U') AS xtype, IF(t.table_type = 'VIEW', 'V', 'U') AS type, " +
+        $"0 AS parent_obj, 1 AS uid, t.create_time AS crdate, 0 AS category FROM information_schema.tables t WHERE t.table_schema = {b} " +
+        $"UNION ALL SELECT {Oid("p.nome", b)}, p.nome, p.tipo, p.tipo, 0, 1, p.criado, 0 FROM tds.procedimentos p WHERE p.banco = {b} " +
+        $"UNION ALL SELECT {Oid("CONCAT(c.table_name, '.', c.constraint_name)", b)}, {NomeRestricao("c.constraint_name", "c.table_name")}, " +
+        "CASE c.constraint_type WHEN 'PRIMARY KEY' THEN 'PK' WHEN 'FOREIGN KEY' THEN 'F' WHEN 'UNIQUE' THEN 'UQ' ELSE 'C' END, " +
+        "CASE c.constraint_type WHEN 'PRIMARY KEY' THEN 'K' WHEN 'FOREIGN KEY' THEN 'F' WHEN 'UNIQUE' THEN 'K' ELSE 'C' END, " +
+        $"{Oid("c.table_name", b)}, 1, NULL, 0 FROM information_schema.table_constraints c WHERE c.constraint_schema = {b})";
+
+    static string Xtype(string c) =>
+        $"CASE {c}.data_type WHEN 'int' THEN 56 WHEN 'bigint' THEN 127 WHEN 'smallint' THEN 52 WHEN 'tinyint' THEN IF({c}.column_type LIKE 'tinyint(1)%', 104, 48) " +
+        "WHEN 'decimal' THEN 106 WHEN 'double' THEN 62 WHEN 'float' THEN 59 WHEN 'datetime' THEN 61 WHEN 'date' THEN 40 WHEN 'time' THEN 41 " +
+        "WHEN 'char' THEN 175 WHEN 'varchar' THEN 231 WHEN 'longblob' THEN 34 WHEN 'varbinary' THEN 165 ELSE 99 END";
+
+    static string TipoSql(string c) =>
+        $"IF({c}.column_comment <> '', SUBSTRING_INDEX({c}.column_comment, '(', 1), CASE {c}.data_type WHEN 'tinyint' THEN IF({c}.column_type LIKE 'tinyint(1)%', 'bit', 'tinyint') " +
+        $"WHEN 'double' THEN 'float' WHEN 'float' THEN 'real' WHEN 'varchar' THEN 'nvarchar' WHEN 'longtext' THEN 'ntext' WHEN 'mediumtext' THEN 'ntext' WHEN 'longblob' THEN 'image' ELSE {c}.data_type END)";
+
+    public static string SysColumns(string b) =>
+        $"(SELECT {Oid("c.table_name", b)} AS id, c.column_name AS name, c.ordinal_position AS colid, c.ordinal_position AS colorder, " +
+        $"IF(c.extra LIKE '%auto_increment%', 128, 0) AS status, {Xtype("c")} AS xtype, {Xtype("c")} AS xusertype, " +
+        "IFNULL(c.character_maximum_length, c.numeric_precision) AS length, c.numeric_precision AS prec, c.numeric_scale AS scale, " +
+        $"IF(c.is_nullable = 'YES', 1, 0) AS isnullable, 0 AS iscomputed FROM information_schema.columns c WHERE c.table_schema = {b})";
+
+    static string Bancos(string campos) => $"(SELECT {campos} FROM information_schema.schemata s WHERE s.schema_name NOT IN {Ocultos})";
+    static string Arquivo => "CONCAT(@@datadir, s.schema_name, '.mdf')";
+
+    /// <summary>The catalogue view a table name stands for, as a derived table, or null.</summary>
+    public static string Tabela(SchemaObjectName n, Tradutor t)
+    {
+        string nome = n.BaseIdentifier.Value.ToLowerInvariant(), esquema = n.SchemaIdentifier?.Value.ToLowerInvariant();
+        string db = n.DatabaseIdentifier?.Value;
+        string b = db == null || db.Equals("master", StringComparison.OrdinalIgnoreCase) && nome.StartsWith("sys") ? "DATABASE()" : Tradutor.L(db);
+        if (esquema == "information_schema")
+            return nome switch
+            {
+                "tables" => $"(SELECT t.table_schema AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, {NomeTabela("t")} AS TABLE_NAME, IF(t.table_type = 'VIEW', 'VIEW', 'BASE TABLE') AS TABLE_TYPE FROM information_schema.tables t WHERE t.table_schema = {b})",
+                "columns" => "(SELECT c.table_schema AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, c.table_name AS TABLE_NAME, c.column_name AS COLUMN_NAME, c.ordinal_position AS ORDINAL_POSITION, " +
+                    $"c.column_default AS COLUMN_DEFAULT, c.is_nullable AS IS_NULLABLE, {TipoSql("c")} AS DATA_TYPE, " +
+                    "IF(c.data_type LIKE '%text' OR c.data_type LIKE '%blob', -1, c.character_maximum_length) AS CHARACTER_MAXIMUM_LENGTH, c.character_octet_length AS CHARACTER_OCTET_LENGTH, " +
+                    "c.numeric_precision AS NUMERIC_PRECISION, c.numeric_scale AS NUMERIC_SCALE, c.datetime_precision AS DATETIME_PRECISION, c.character_set_name AS CHARACTER_SET_NAME, " +
+                    $"c.collation_name AS COLLATION_NAME FROM information_schema.columns c WHERE c.table_schema = {b})",
+                "table_constraints" => $"(SELECT c.constraint_schema AS CONSTRAINT_CATALOG, 'dbo' AS CONSTRAINT_SCHEMA, {NomeRestricao("c.constraint_name", "c.table_name")} AS CONSTRAINT_NAME, " +
+                    $"c.table_schema AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, c.table_name AS TABLE_NAME, c.constraint_type AS CONSTRAINT_TYPE FROM information_schema.table_constraints c WHERE c.constraint_schema = {b})",
+                "key_column_usage" or "constraint_column_usage" => $"(SELECT k.constraint_schema AS CONSTRAINT_CATALOG, 'dbo' AS CONSTRAINT_SCHEMA, {NomeRestricao("k.constraint_name", "k.table_name")} AS CONSTRAINT_NAME, " +
+                    $"k.table_schema AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, k.table_name AS TABLE_NAME, k.column_name AS COLUMN_NAME, k.ordinal_position AS ORDINAL_POSITION FROM information_schema.key_column_usage k WHERE k.constraint_schema = {b})",
+                "referential_constraints" => $"(SELECT r.constraint_schema AS CONSTRAINT_CATALOG, 'dbo' AS CONSTRAINT_SCHEMA, r.constraint_name AS CONSTRAINT_NAME, r.unique_constraint_schema AS UNIQUE_CONSTRAINT_CATALOG, " +
+                    $"'dbo' AS UNIQUE_CONSTRAINT_SCHEMA, {NomeRestricao("r.unique_constraint_name", "r.referenced_table_name")} AS UNIQUE_CONSTRAINT_NAME, 'SIMPLE' AS MATCH_OPTION, r.update_rule AS UPDATE_RULE, " +
+                    $"r.delete_rule AS DELETE_RULE FROM information_schema.referential_constraints r WHERE r.constraint_schema = {b})",
+                "routines" => $"(SELECT p.banco AS ROUTINE_CATALOG, 'dbo' AS ROUTINE_SCHEMA, p.nome AS ROUTINE_NAME, IF(p.tipo = 'P', 'PROCEDURE', 'FUNCTION') AS ROUTINE_TYPE, p.texto AS ROUTINE_DEFINITION FROM tds.procedimentos p WHERE p.banco = {b})",
+                "views" => $"(SELECT v.table_schema AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, v.table_name AS TABLE_NAME, v.view_definition AS VIEW_DEFINITION FROM information_schema.views v WHERE v.table_schema = {b})",
+                _ => null
+            };
+        if (esquema != null && esquema != "dbo" && esquema != "sys") return null;
+        return nome switch
+        {
+            "sysobjects" or "objects" or "all_objects" => SysObjects(b),
+            "tables" when esquema == "sys" => $"(SELECT * FROM {SysObjects(b)} AS o WHERE o.xtype = 'U')",
+            "procedures" when esquema == "sys" => $"(SELECT * FROM {SysObjects(b)} AS o WHERE o.xtype = 'P')",
+            "syscolumns" or "columns" => SysColumns(b),
+            "sysdatabases" or "databases" => Bancos($"s.schema_name AS name, {Oid("s.schema_name", "''")} AS dbid, {Oid("s.schema_name", "''")} AS database_id, {Arquivo} AS filename, 0 AS status, 80 AS cmptlevel"),
+            "sysaltfiles" or "master_files" => Bancos($"{Oid("s.schema_name", "''")} AS dbid, {Oid("s.schema_name", "''")} AS database_id, 1 AS fileid, s.schema_name AS name, {Arquivo} AS filename, {Arquivo} AS physical_name"),
+            _ => null
+        };
+    }
+
+    static string Limpo(string nome) => nome.Trim().Trim('[', ']', '"');
+
+    public static string ObjectId(ScalarExpression a, Tradutor t)
+    {
+        if (a is not StringLiteral s)
+            return $"(SELECT o.id FROM {SysObjects()} AS o WHERE o.name = REPLACE(REPLACE(SUBSTRING_INDEX({t.T(a)}, '.', -1), '[', ''), ']', '') LIMIT 1)";
+        var partes = s.Value.Split('.');
+        string nome = Limpo(partes[^1]);
+        string db = partes.Length >= 3 ? Limpo(partes[^3]) : "";
+        if (nome.StartsWith('#')) return t.TemporariaExiste(nome) ? Oid(Tradutor.L(nome), "'tempdb'") : "NULL";
+        string b = db == "" ? "DATABASE()" : Tradutor.L(db);
+        return $"(SELECT o.id FROM {SysObjects(b)} AS o WHERE o.name = {Tradutor.L(nome)} LIMIT 1)";
+    }
+
+    public static string ObjectProperty(string id, string prop, Tradutor t)
+    {
+        string Existe(string de, string cond) => $"IF(EXISTS(SELECT 1 FROM {de} WHERE {cond}), 1, 0)";
+        string tab = "information_schema.tables x", onde = $"x.table_schema = DATABASE() AND {Oid("x.table_name", "DATABASE()")} = {id}";
+        return prop.ToLowerInvariant() switch
+        {
+            "isprocedure" => Existe("tds.procedimentos p", $"p.banco = DATABASE() AND p.tipo = 'P' AND {Oid("p.nome", "DATABASE()")} = {id}"),
+            "isusertable" or "istable" => Existe(tab, onde + " AND x.table_type = 'BASE TABLE'"),
+            "isview" => Existe(tab, onde + " AND x.table_type = 'VIEW'"),
+            "tablehasidentity" => Existe("information_schema.columns x", $"x.table_schema = DATABASE() AND x.extra LIKE '%auto_increment%' AND {Oid("x.table_name", "DATABASE()")} = {id}"),
+            "tablehasprimarykey" => Existe("information_schema.table_constraints x", $"x.constraint_schema = DATABASE() AND x.constraint_type = 'PRIMARY KEY' AND {Oid("x.table_name", "DATABASE()")} = {id}"),
+            _ => "NULL"
+        };
+    }
+
+    public static string ColumnProperty(string id, string coluna, string prop)
+    {
+        string onde = $"x.table_schema = DATABASE() AND {Oid("x.table_name", "DATABASE()")} = {id} AND x.column_name = {coluna}";
+        return prop.ToLowerInvariant() switch
+        {
+            "isidentity" => $"IF(EXISTS(SELECT 1 FROM information_schema.columns x WHERE {onde} AND x.extra LIKE '%auto_increment%'), 1, 0)",
+            "allowsnull" => $"(SELECT IF(x.is_nullable = 'YES', 1, 0) FROM information_schema.columns x WHERE {onde})",
+            "precision" => $"(SELECT IFNULL(x.character_maximum_length, x.numeric_precision) FROM information_schema.columns x WHERE {onde})",
+            _ => "NULL"
+        };
+    }
+}
