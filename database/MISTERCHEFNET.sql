@@ -1,0 +1,12192 @@
+CREATE TABLE [Abertura Caixa] (
+[Data/Hora Abertura] datetime NULL,
+[Troco] decimal(18,4) NULL,
+[Operador Abertura] varchar(100) NULL,
+[Período Abertura] varchar(100) NULL,
+[Nº Caixa] int NULL,
+[Data/Hora Fechamento] datetime NULL,
+[Operador Fechamento] varchar(100) NULL,
+[Nº Fechamento] int NULL,
+[Loja] int NULL,
+[Nome Caixa] varchar(100) NULL
+)
+GO
+CREATE TABLE [Abertura Controle] (
+[Nº Caixa] int NULL
+)
+GO
+CREATE TABLE [Adicionais] (
+[Código Produto] float NULL,
+[Código Adicional] float NULL,
+[Loja] int NULL,
+[Operador] varchar(100) NULL,
+[Data Atualização] datetime NULL,
+[Contador] int IDENTITY(1,1) NOT NULL,
+[Código] int NULL,
+[Adicional] varchar(100) NULL,
+[Não] varchar(100) NULL,
+[foi] varchar(100) NULL,
+[possível] varchar(100) NULL,
+[completar] varchar(100) NULL,
+[a] varchar(100) NULL,
+[importação] int NULL,
+[Adicionais] varchar(100) NULL,
+[Contador Inteiros] int NULL,
+[GuidVenda] varchar(50) NULL,
+[Local Impressão] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Tipo] int NULL,
+CONSTRAINT [PK_Adicionais] PRIMARY KEY ([Contador])
+)
+GO
+CREATE TABLE [Adicional] (
+[Codigo Especial] int NULL,
+[Loja] int NULL,
+[Operador] varchar(100) NULL,
+[Atualiza Data] datetime NULL,
+[Codigo Origem] int NULL,
+[Codigo] float NULL,
+[Codigo Composto] int NULL,
+[Config Loja] int NULL,
+[Codigo Produto] float NULL,
+[Código Adicional] int NULL,
+[Abate Produto Happy Hour] varchar(100) NULL,
+[Atualizacao Preço] decimal(18,4) NULL,
+[Atualização Não exibir no Cardápio] varchar(100) NULL,
+[Auditoria] varchar(100) NULL,
+[Bloquear Preço] decimal(18,4) NULL,
+[Botao Touch Cor 1] varchar(100) NULL,
+[Botao Touch Cor 2] varchar(100) NULL,
+[Botao Touch Cor 3] varchar(100) NULL,
+[CFOP] varchar(50) NULL,
+[COD_NCM] int NULL,
+[CST] varchar(100) NULL,
+[Cobrar Consumação] varchar(100) NULL,
+[Cobrar Serviço] decimal(18,4) NULL,
+[Codigo Happy Hour] int NULL,
+[Complemento] varchar(255) NULL,
+[Créditos] decimal(18,4) NULL,
+[Código Fornecedor] int NULL,
+[Código Produto] float NULL,
+[Código Referência] int NULL,
+[Data Atualização] datetime NULL,
+[Data Atualização Não Exibir no Cardápio] datetime NULL,
+[Data Última Compra] datetime NULL,
+[Desconto Automatico] decimal(18,4) NULL,
+[Descrição Produto] varchar(255) NULL,
+[Dividido por] varchar(100) NULL,
+[Encomendado] varchar(100) NULL,
+[Estoque Online] decimal(18,4) NULL,
+[Exibe Adicional] varchar(100) NULL,
+[Exibe Adicional em Cascata] varchar(100) NULL,
+[Exige Observação] varchar(255) NULL,
+[Fornecedor] varchar(100) NULL,
+[Grupo] varchar(100) NULL,
+[IAT] varchar(100) NULL,
+[IPI] decimal(18,4) NULL,
+[IPPT] varchar(100) NULL,
+[Imposto] decimal(18,4) NULL,
+[Imprimir Boqueta] bit NULL DEFAULT 0,
+[Imprimir Monitor] bit NULL DEFAULT 0,
+[Imprimir Ticket 1 a 1] bit NULL DEFAULT 0,
+[Integracao Chopp Control] varchar(100) NULL,
+[Integracao Digitot] varchar(100) NULL,
+[Inventario no Fechamento] varchar(100) NULL,
+[Local Impressão] varchar(100) NULL,
+[Mais Vendidos] varchar(100) NULL,
+[Margem Lucro] decimal(18,4) NULL,
+[Medidor Fluxo Digitot] varchar(100) NULL,
+[Menor de Idade] varchar(100) NULL,
+[Nao Vendavel] bit NULL DEFAULT 0,
+[Nao Vender Adicional] bit NULL DEFAULT 0,
+[Nome Produto] varchar(100) NULL,
+[Novo Preço] decimal(18,4) NULL,
+[Não Exibir no Cardápio] bit NULL DEFAULT 0,
+[Ordem Mais Vendidos] int NULL,
+[Ordem Touch] int NULL,
+[Periodicidade Inventario] varchar(100) NULL,
+[Permitir Venda Fracionada] varchar(100) NULL,
+[Pesável] varchar(100) NULL,
+[Plano de Contas] varchar(100) NULL,
+[Plano de Contas2] varchar(100) NULL,
+[Pontos] decimal(18,4) NULL,
+[Pontos Para Troca] decimal(18,4) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Preço Venda] decimal(18,4) NULL,
+[Processado] varchar(100) NULL,
+[Produto Composto] varchar(100) NULL,
+[Produto Happy Hour] varchar(100) NULL,
+[Promo Data Fim] datetime NULL,
+[Promo Data Inicio] datetime NULL,
+[Promo Domingo] varchar(100) NULL,
+[Promo Habilitado] varchar(100) NULL,
+[Promo Hora Fim] varchar(100) NULL,
+[Promo Hora Inicio] varchar(100) NULL,
+[Promo Percentual] decimal(18,4) NULL,
+[Promo Preço] decimal(18,4) NULL,
+[Promo Quarta] varchar(100) NULL,
+[Promo Quinta] varchar(100) NULL,
+[Promo Sabado] varchar(100) NULL,
+[Promo Segunda] varchar(100) NULL,
+[Promo Sexta] varchar(100) NULL,
+[Promo Terça] varchar(100) NULL,
+[Quantidade Estoque] decimal(18,4) NULL,
+[Quantidade Maxima Adicionais] decimal(18,4) NULL,
+[Quantidade Mínima] decimal(18,4) NULL,
+[Quantidade Venda] decimal(18,4) NULL,
+[Receita] varchar(100) NULL,
+[Redução ICMS] decimal(18,4) NULL,
+[Setor] varchar(100) NULL,
+[Subgrupo] varchar(100) NULL,
+[Tecla Terminal] int NULL,
+[Tempo Adicional Entrega] int NULL,
+[Texto Botao Pocket] varchar(255) NULL,
+[Texto Botão Touch] varchar(255) NULL,
+[Texto Fiscal] varchar(255) NULL,
+[Tributo] decimal(18,4) NULL,
+[Tributo Compra] decimal(18,4) NULL,
+[Um Adicional] varchar(100) NULL,
+[Unidade] varchar(100) NULL,
+[Unidade Compra] varchar(100) NULL,
+[Validade1] datetime NULL,
+[Validade2] datetime NULL,
+[Vender Apenas em Promo] varchar(100) NULL,
+[contabilizar_ticket_medio] decimal(18,4) NULL,
+[linha_wisr] varchar(100) NULL,
+[CFOP_Venda] varchar(100) NULL,
+[COFINS] decimal(18,4) NULL,
+[COFINS_Per_Entrada] decimal(18,4) NULL,
+[COFINS_Tipo_Calculo] decimal(18,4) NULL,
+[COFINS_Tipo_Calculo_Entrada] decimal(18,4) NULL,
+[COFINS_Valor_Entrada] decimal(18,4) NULL,
+[COFINS_valor] decimal(18,4) NULL,
+[CSOSN] varchar(100) NULL,
+[CSOSN_Entrada] decimal(18,4) NULL,
+[CST_COFINS] decimal(18,4) NULL,
+[CST_COFINS_Entrada] decimal(18,4) NULL,
+[CST_CSOSN_Venda] varchar(100) NULL,
+[CST_PIS] decimal(18,4) NULL,
+[CST_PIS_Entrada] decimal(18,4) NULL,
+[CodServicoAbrasf] decimal(18,4) NULL,
+[CodigoExportacao] int NULL,
+[CodigoNaturezaReceita] int NULL,
+[ExibirComoAdicional] bit NULL DEFAULT 0,
+[ExibirComoHappyHour] bit NULL DEFAULT 0,
+[ExigibilidadeISS] varchar(100) NULL,
+[IndicadorIncentivoFiscal] varchar(100) NULL,
+[NaturezaOperacaoISSQN] varchar(100) NULL,
+[PERMITE_NUMIDENTIFICACAO] bit NULL DEFAULT 0,
+[PER_REDUCAO_BC_ICMS] decimal(18,4) NULL,
+[PIS] decimal(18,4) NULL,
+[PIS_Per_Entrada] decimal(18,4) NULL,
+[PIS_Tipo_Calculo] decimal(18,4) NULL,
+[PIS_Tipo_Calculo_Entrada] decimal(18,4) NULL,
+[PIS_Valor_Entrada] decimal(18,4) NULL,
+[PIS_valor] decimal(18,4) NULL,
+[Quantidade Minima Adicionais] decimal(18,4) NULL,
+[TIPO_ITEM] int NULL,
+[UtilizaCodigoBarras] int NULL
+)
+GO
+CREATE TABLE [ALIQUOTA] (
+[NU_TAXA] decimal(18,4) NULL,
+[NM_ALIQUOTA] decimal(18,4) NULL,
+[ALIQUOTA_ID] decimal(18,4) NULL,
+[LOJA_ID] int NULL
+)
+GO
+CREATE TABLE [Almoxarifado Composições] (
+[Código Produto] float NULL,
+[Nome Produto] varchar(100) NULL,
+[Composição] varchar(100) NULL,
+[Quantidade Saída] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Preço] decimal(18,4) NULL,
+[Valor] decimal(18,4) NULL,
+[Processado] varchar(100) NULL,
+[Permite Venda Fracionada] bit NULL DEFAULT 0,
+[Composto] varchar(100) NULL,
+[Pesável] varchar(100) NULL,
+[Código Composto] int NULL,
+[GUID Composto] varchar(50) NULL,
+[GUID] varchar(50) NULL,
+[Código] int IDENTITY(1,1) NOT NULL,
+[Produto] varchar(100) NULL,
+[Nome] varchar(100) NULL,
+[Saída] decimal(18,4) NULL,
+[Permite] bit NULL DEFAULT 0,
+[Venda] varchar(100) NULL,
+[Fracionada] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
+[Preço Compra] decimal(18,4) NULL,
+CONSTRAINT [PK_Almoxarifado Composições] PRIMARY KEY ([Código])
+)
+GO
+CREATE TABLE [Area_Loja] (
+[Codigo_Area] int NULL,
+[Desc_Area] varchar(100) NULL,
+[Codigo] int NULL,
+[NOME_AREA] varchar(100) NULL,
+[DT_ATUALIZACAO] datetime NULL,
+[Operador] varchar(100) NULL
+)
+GO
+CREATE TABLE [BackupArquivoRemessa] (
+[NomeArquivo] text NULL,
+[TextoArquivo] text NULL,
+[Id] int IDENTITY(1,1) NOT NULL,
+CONSTRAINT [PK_BackupArquivoRemessa] PRIMARY KEY ([Id])
+)
+GO
+CREATE TABLE [Bairros] (
+[Bairro] varchar(100) NULL,
+[Código Loja] int NULL,
+[Código Bairro] int NULL,
+[Data Atualização] datetime NULL,
+[Operador] varchar(100) NULL
+)
+GO
+CREATE TABLE [Balcao Pendente] (
+[arz Destino] decimal(18,4) NULL,
+[Cupom Tela Balcao] decimal(18,4) NULL,
+[Contador Inteiros] int NULL,
+[Código Produto] float NULL,
+[Impresso] bit NULL DEFAULT 0,
+[Nome Produto] varchar(100) NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Unidade] varchar(100) NULL,
+[AcrescimoFracionado] decimal(18,4) NULL,
+[GuidVenda] varchar(50) NULL,
+[Nome Balcão Pendente] varchar(100) NULL,
+[Nº Cupom Balcão] int NULL,
+[Preço Original] decimal(18,4) NULL,
+[Subgrupo] varchar(100) NULL,
+[Valor Desconto] decimal(18,4) NULL,
+[cpfSocioTorcedor] varchar(20) NULL,
+[descontoSocioTorcedor] decimal(18,4) NULL,
+[Then] varchar(100) NULL,
+[arz Numero Cupom] decimal(18,4) NULL,
+[Tipo Busca] varchar(100) NULL,
+[Busca Input] varchar(100) NULL,
+[Texto Busca] varchar(255) NULL,
+[Tipofiltro] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [BancosBacen] (
+[Descricao] varchar(255) NULL,
+[Codigo] int NULL
+)
+GO
+CREATE TABLE [BandeirasCartao] (
+[Tef] decimal(18,4) NULL,
+[CodigoBandeira] int NULL,
+[Descricao] varchar(255) NULL
+)
+GO
+CREATE TABLE [BandeirasCartaoAuttar] (
+[COD_BANDEIRA] int NULL,
+[NOME_BANDEIRA] varchar(100) NULL
+)
+GO
+CREATE TABLE [CAD_PAFECF] (
+[NomeComercial] varchar(100) NULL,
+[CNPJ] varchar(20) NULL,
+[MD5PrincipalExe] varchar(100) NULL
+)
+GO
+CREATE TABLE [Cadastro Portaria] (
+[Adicional] varchar(100) NULL,
+[Comanda] varchar(100) NULL,
+[Contador Inteiros] int NULL,
+[Nome Funcionário] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Observação] varchar(255) NULL,
+[Operador] varchar(100) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Preço] decimal(18,4) NULL,
+[DDD] varchar(100) NULL,
+[Telefone] varchar(20) NULL,
+[Formata Texto Dados Minusculo] varchar(255) NULL,
+[RG] varchar(20) NULL,
+[Data Nascimento] datetime NULL,
+[Mala Direta] bit NULL DEFAULT 0,
+[Homem] bit NULL DEFAULT 0,
+[Loja] int NULL,
+[Gid] int NULL,
+[Codigo] float NULL,
+[Novo] bit NULL DEFAULT 0,
+[Cartao] decimal(18,4) NULL,
+[Nome] varchar(100) NULL,
+[Nascimento] datetime NULL,
+[Limite] decimal(18,4) NULL,
+[Cliente] varchar(100) NULL,
+[VIP] bit NULL DEFAULT 0,
+[Consumacao] bit NULL DEFAULT 0,
+[Cons Homem] decimal(18,4) NULL,
+[Cons Mulher] decimal(18,4) NULL,
+[Liberado] bit NULL DEFAULT 0,
+[Terminal Numero] varchar(100) NULL,
+[Consumacao1] decimal(18,4) NULL,
+[Lj Cliente] decimal(18,4) NULL,
+[Pre Pago] bit NULL DEFAULT 0,
+[Maior18] bit NULL DEFAULT 0,
+[Ativado] bit NULL DEFAULT 0,
+[Texto Busca] varchar(255) NULL,
+[item Busca Loja] int NULL,
+[My Texto SQL] varchar(255) NULL,
+[Input Dado] varchar(100) NULL,
+[Config Loja] int NULL,
+[Nome Campo] varchar(100) NULL,
+[Busca] varchar(100) NULL,
+[x SQL] varchar(255) NULL,
+[SQL] text NULL,
+[criterio] varchar(100) NULL,
+[codigo Loja] int NULL,
+[Bairro] varchar(100) NULL,
+[CGC] varchar(100) NULL,
+[CPF] varchar(20) NULL,
+[Cartão de Crédito] decimal(18,4) NULL,
+[Cheque Sem Fundo] decimal(18,4) NULL,
+[Cliente Especial] varchar(100) NULL,
+[Complemento] varchar(255) NULL,
+[Código Cliente] int NULL,
+[Endereço] varchar(255) NULL,
+[Nome Cliente] varchar(100) NULL,
+[Numero] int NULL,
+[Não aceitar Pendura] bit NULL DEFAULT 0,
+[Observação Bloqueio] varchar(255) NULL,
+[Pontos] decimal(18,4) NULL,
+[Taxa Entrega] decimal(18,4) NULL,
+[Texto Sugestão] varchar(255) NULL,
+[Cidade] varchar(100) NULL,
+[Estado] varchar(50) NULL,
+[CpfNoCupomFiscalFidelidade] varchar(20) NULL,
+[FidelidadeWeb] varchar(100) NULL,
+[Tipo_Pessoa] int NULL,
+[CEP] varchar(10) NULL
+)
+GO
+CREATE TABLE [Cadastro Ruas] (
+[CEP] varchar(10) NULL,
+[RD ColReg] varchar(100) NULL,
+[C Texto] varchar(255) NULL,
+[Config Usuario Nome] varchar(100) NULL,
+[null] varchar(100) NULL,
+[Codigo] float NULL,
+[BAIRRO] varchar(100) NULL,
+[CIDADE] varchar(100) NULL,
+[Contador] int IDENTITY(1,1) NOT NULL,
+[NOME_RUA] varchar(100) NULL,
+[Observação] varchar(255) NULL,
+[Operador] varchar(100) NULL,
+[TIPO] int NULL,
+[Taxa de Entrega] decimal(18,4) NULL,
+[UF] varchar(2) NULL,
+[IBGE Cidade] varchar(100) NULL,
+[IBGE UF] varchar(2) NULL,
+[c Box Pesquisa] varchar(100) NULL,
+[Busca Rapida] decimal(18,4) NULL,
+CONSTRAINT [PK_Cadastro Ruas] PRIMARY KEY ([Contador])
+)
+GO
+CREATE TABLE [Caixa] (
+[loja] int NULL,
+[data caixa] datetime NULL,
+[nº caixa] int NULL,
+[nº cupom] int NULL,
+[valor líquido] decimal(18,4) NULL,
+[Data Operação] datetime NULL,
+[Tipo Pagamento] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Valor Total] decimal(18,4) NULL,
+[Número Pessoas] int NULL,
+[Período] varchar(100) NULL,
+[Mesa] int NULL,
+[Sangria] decimal(18,4) NULL,
+[Ticket] decimal(18,4) NULL,
+[Cartão] decimal(18,4) NULL,
+[Repique] decimal(18,4) NULL,
+[Crédito Pendura] decimal(18,4) NULL,
+[Setor] varchar(100) NULL,
+[Valor Maior] decimal(18,4) NULL,
+[Caixa Local] varchar(100) NULL,
+[C] varchar(100) NULL,
+[Data Movimento] datetime NULL,
+[coo] int NULL,
+[ordem nota fiscal] int NULL,
+[Automatico] varchar(100) NULL,
+[Credor] varchar(100) NULL,
+[Serie Nota Fiscal] varchar(100) NULL,
+[Subserie Nota Fiscal] varchar(100) NULL,
+[Data Vencimento] datetime NULL,
+[Nº Banco] int NULL,
+[Nº Cheque] decimal(18,4) NULL,
+[Telefone] varchar(20) NULL,
+[Nome Cheque] varchar(100) NULL,
+[RG] varchar(20) NULL,
+[GuidNfe] varchar(50) NULL
+)
+GO
+CREATE TABLE [Caixa Local] (
+[Nº Cupom] int NULL,
+[tipo pagamento] varchar(100) NULL,
+[Loja] int NULL,
+[Data Movimento] datetime NULL,
+[sangria] decimal(18,4) NULL,
+[valor total] decimal(18,4) NULL,
+[crédito pendura] decimal(18,4) NULL,
+[coo] int NULL,
+[ordem nota fiscal] int NULL,
+[nº caixa] varchar(100) NULL,
+[repique] decimal(18,4) NULL,
+[cartão] decimal(18,4) NULL,
+[ticket] decimal(18,4) NULL,
+[Data Operação] datetime NULL,
+[Valor Líquido] decimal(18,4) NULL,
+[Data Caixa] datetime NULL,
+[Nº Fechamento] int NULL,
+[Data Vencimento] datetime NULL,
+[Período] varchar(100) NULL,
+[Entrega_Programada] decimal(18,4) NULL,
+[Sinal] decimal(18,4) NULL,
+[Setor] varchar(100) NULL,
+[Gravar em Moviment] varchar(100) NULL,
+[Número Pessoas] int NULL,
+[Valor Apurado] decimal(18,4) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Mesa] int NULL,
+[CAIXA LOCAL] varchar(100) NULL,
+[NUMEROSERIEECF] int NULL,
+[Informativo_Cancelamento] decimal(18,4) NULL,
+[GerouContasAPagarPedidosOnline] decimal(18,4) NULL,
+[ComissaoPedidosOnline] decimal(18,4) NULL,
+[Caixa] int NULL
+)
+GO
+CREATE TABLE [Caixa XML Enviado] (
+[Data] datetime NULL,
+[Loja] int NULL,
+[Weekly] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Caixas em Uso] (
+[Data Caixa] datetime NULL,
+[Numero Caixa] int NULL,
+[Em Processo] decimal(18,4) NULL,
+[Nome Caixa] varchar(100) NULL,
+[Entrada] decimal(18,4) NULL,
+[Nº Cupom] int NULL,
+[Nº Fechamento] int NULL,
+[Quantidade] decimal(18,4) NULL,
+[Computador] varchar(100) NULL,
+[Endereço] varchar(255) NULL,
+[Entregador] varchar(100) NULL,
+[Nome Cliente] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Pedido] varchar(100) NULL,
+[Status] int NULL,
+[Telefone] varchar(20) NULL,
+[Código Cliente] int NULL,
+[Nome Produto] varchar(100) NULL,
+[Valor] decimal(18,4) NULL,
+[Código Produto] float NULL,
+[Estoque] decimal(18,4) NULL,
+[Imposto] decimal(18,4) NULL,
+[Preço Venda] decimal(18,4) NULL,
+[Tributo] varchar(100) NULL,
+[CARTAO] decimal(18,4) NULL,
+[CHEQUE] varchar(100) NULL,
+[Caixa] int NULL,
+[Cartão] bit NULL DEFAULT 0,
+[DINHEIRO] decimal(18,4) NULL,
+[TICKET] bit NULL DEFAULT 0,
+[Total] decimal(18,4) NULL,
+[DataProblema] datetime NULL,
+[QuantidadePendente] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Cartões Bloqueados] (
+[Cartão] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Cartões Crédito] (
+[nome cartão] varchar(100) NULL,
+[tipo cartão] varchar(100) NULL,
+[Código Cartão] decimal(18,4) NULL,
+[Loja] int NULL,
+[OperadoraCartao] decimal(18,4) NULL,
+[SINAL] varchar(100) NULL,
+[Cobrar Serviço] bit NULL DEFAULT 0,
+[Contador Inteiros] int NULL,
+[Código Produto] float NULL,
+[Mesa] int NULL,
+[Minuto] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Nº Controle] int NULL,
+[Número Pessoas] int NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Reserva] varchar(100) NULL,
+[Situação] varchar(100) NULL,
+[COO] int NULL,
+[CooConferenciaConta] varchar(100) NULL,
+[DataMovimentoECF] datetime NULL,
+[NumeroSerieECFConferenciaConta] varchar(50) NULL,
+[SerieFiscal] varchar(100) NULL,
+[Nome Ticket] varchar(100) NULL,
+[Codigo] float NULL,
+[Forma de Pagamento] varchar(100) NULL,
+[Numero de Pedidos Entregue no Tempo Padrão] int NULL,
+[Tempo Adicional para Pedidos] varchar(100) NULL,
+[Tempo Entrega Padrão] varchar(100) NULL,
+[Valor] decimal(18,4) NULL,
+[Código Ticket] decimal(18,4) NULL,
+[PagamentoTef] varchar(100) NULL,
+[Tipo Pagamento] bit NULL DEFAULT 0,
+[Data Atualização] datetime NULL,
+[Desconto] decimal(18,4) NULL,
+[Fechar Data Caixa] datetime NULL,
+[No Dias] int NULL,
+[Operador] varchar(100) NULL,
+[Operadora] varchar(100) NULL
+)
+GO
+CREATE TABLE [Cartoes Gerados] (
+[Nome Cliente] varchar(100) NULL,
+[Cartão] decimal(18,4) NULL,
+[Homem] varchar(100) NULL,
+[Valor Consumação Homem] decimal(18,4) NULL,
+[Valor Consumação Mulher] decimal(18,4) NULL,
+[consumação] varchar(100) NULL,
+[Valor Consumação] decimal(18,4) NULL,
+[Mesa] int NULL,
+[Pre Pago] decimal(18,4) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Cartões Ocorrencias] (
+[Data Caixa] datetime NULL,
+[Loja] int NULL
+)
+GO
+CREATE TABLE [Cartões Ocorrencias Local] (
+[Data Caixa] datetime NULL
+)
+GO
+CREATE TABLE [Cartões Pagos] (
+[Cartão] decimal(18,4) NULL,
+[Valor Consumação] decimal(18,4) NULL,
+[Homem] decimal(18,4) NULL,
+[Consumação] decimal(18,4) NULL,
+[Data Caixa] datetime NULL,
+[Loja] int NULL,
+[Periodo] varchar(100) NULL,
+[Período] varchar(100) NULL
+)
+GO
+CREATE TABLE [Cartões Pagos Local] (
+[Nº Caixa] int NULL,
+[Data Caixa] datetime NULL
+)
+GO
+CREATE TABLE [cep] (
+[cep] varchar(10) NULL,
+[NOME_RUA] varchar(100) NULL,
+[CIDADE] varchar(100) NULL,
+[Bairro] varchar(100) NULL,
+[Taxa de Entrega] decimal(18,4) NULL,
+[Atualizado] decimal(18,4) NULL,
+[Nova] varchar(100) NULL,
+[Taxa] decimal(18,4) NULL,
+[de] varchar(100) NULL,
+[Entrega] varchar(100) NULL,
+[TIPO] int NULL,
+[UF] varchar(2) NULL,
+[Observação] varchar(255) NULL,
+[Operador] varchar(100) NULL,
+[Mapa] decimal(18,4) NULL,
+[IBGE UF] varchar(2) NULL,
+[IBGE Cidade] varchar(100) NULL
+)
+GO
+CREATE TABLE [CFOP] (
+[Código CFOP] nvarchar(50) NULL,
+[Nome CFOP] nvarchar(500) NULL,
+[Data Atualização] datetime NULL DEFAULT getdate(),
+[Operador] nvarchar(50) NULL,
+[CodigoCFOPInterestadual] varchar(50) NULL,
+[FinalidadeNFe] decimal(18,4) NULL,
+[Código Loja] int NULL
+)
+GO
+CREATE TABLE [Clientes] (
+[Código Cliente] int NULL,
+[Loja] int NULL,
+[Telefone] varchar(20) NULL,
+[Nome Cliente] varchar(100) NULL,
+[Endereço] varchar(255) NULL,
+[Numero] int NULL,
+[Bairro] varchar(100) NULL,
+[CEP] varchar(10) NULL,
+[Data Nascimento] datetime NULL,
+[Observação] varchar(255) NULL,
+[e-mail] varchar(255) NULL,
+[Taxa Entrega] decimal(18,4) NULL,
+[Cartão de Crédito] varchar(100) NULL,
+[Nº Cartão] varchar(100) NULL,
+[Código Segurança Cartão] varchar(100) NULL,
+[Validade Cartão] varchar(100) NULL,
+[Tipo Midia] int NULL,
+[Tipo Moradia] int NULL,
+[Contador CEP] int NULL,
+[Data Atualização] datetime NULL,
+[Homem] bit NULL DEFAULT 0,
+[Operador] varchar(100) NULL,
+[Complemento] varchar(255) NULL,
+[FidelidadeWeb] bit NULL DEFAULT 0,
+[CpfNoCupomFiscalFidelidade] bit NULL DEFAULT 0,
+[Cidade] varchar(100) NULL,
+[IBGE Municipio] decimal(18,4) NULL,
+[Estado] varchar(50) NULL,
+[DDD] varchar(100) NULL,
+[Código] int IDENTITY(1,1) NOT NULL,
+[Cliente] varchar(100) NULL,
+[Novo] decimal(18,4) NULL,
+[Pontos] varchar(100) NULL,
+[Tipo] int NULL,
+[Código Externo] int NULL,
+[Caixa] int NULL,
+[C] varchar(100) NULL,
+[Conta Corrente Assinada] varchar(100) NULL,
+[Mala Direta] varchar(100) NULL,
+[Última Visita] datetime NULL,
+[Visitas] varchar(100) NULL,
+[Pontos Acumulados] varchar(100) NULL,
+[Deletado] decimal(18,4) NULL,
+[Movimentação] varchar(100) NULL,
+[M] varchar(100) NULL,
+[Fax] varchar(20) NULL,
+[RG] varchar(20) NULL,
+[CPF] varchar(20) NULL,
+[Texto Sugestão] varchar(255) NULL,
+[Nome Empresa] varchar(100) NULL,
+[Automatico] decimal(18,4) NULL,
+[Licença] varchar(100) NULL,
+[CGC] varchar(100) NULL,
+[Taxa de Entrega] decimal(18,4) NULL,
+[Atualizado] decimal(18,4) NULL,
+[Nova] varchar(100) NULL,
+[Taxa] decimal(18,4) NULL,
+[de] varchar(100) NULL,
+[Entrega] varchar(100) NULL,
+[Código Empresa] int NULL,
+[Autorizar Limpeza Dados] varchar(100) NULL,
+[Limpeza Dados Ate Dia] varchar(100) NULL,
+[Atendimento Revenda Código] int NULL,
+[Contato] varchar(100) NULL,
+[IBGE UF] varchar(2) NULL,
+[StatusNFCe] int NULL,
+[CPFConsumidor] varchar(20) NULL,
+[ChaveCFe] varchar(255) NULL,
+[SAT] varchar(100) NULL,
+[CodigoExterno] int NULL,
+[PagoOnline] decimal(18,4) NULL,
+[NomeIntegracao] varchar(100) NULL,
+[E] varchar(100) NULL,
+[Nome Setor Empresa] varchar(100) NULL,
+[Nome Tipo Funcionário] varchar(100) NULL,
+[NomeTimeFutebol] varchar(100) NULL,
+[Caixa Local] varchar(100) NULL,
+[CA] varchar(100) NULL,
+[A] varchar(100) NULL,
+[Cheque Sem Fundo] varchar(100) NULL,
+[Observação Bloqueio] varchar(255) NULL,
+[CNPJ Empresa] varchar(20) NULL,
+[Cliente Especial] varchar(100) NULL,
+[Código Setor Empresa] int NULL,
+[Código Tipo Funcionário] int NULL,
+[DDD_Celular] varchar(20) NULL,
+[DDD_Comercial] varchar(100) NULL,
+[DDD_FAX] varchar(20) NULL,
+[Data Delete] datetime NULL,
+[Desconto] decimal(18,4) NULL,
+[Email_Alternativo] varchar(255) NULL,
+[Fidelidade] varchar(100) NULL,
+[Limite] varchar(100) NULL,
+[Numero Cracha] int NULL,
+[Não aceitar Pendura] varchar(100) NULL,
+[Operador Delete] varchar(100) NULL,
+[Telefone_Celular] varchar(20) NULL,
+[Telefone_comercial] varchar(20) NULL,
+[www] varchar(100) NULL,
+[Inscrição Estadual] varchar(20) NULL,
+[Codigo_Regiao] int NULL,
+[Contato_Comercial] varchar(100) NULL,
+[Nome_Regiao] varchar(100) NULL,
+[SolicitarCPFNota] bit NULL DEFAULT 0,
+[Tipo_Pessoa] int NULL,
+[chave_nfe] varchar(255) NULL,
+[numero_nf] int NULL,
+[totalizador] decimal(18,4) NULL,
+[Código Loja] int NULL,
+[Cartao Credito] decimal(18,4) NULL,
+[Taxa Entraga] decimal(18,4) NULL,
+[GUID] varchar(50) NULL,
+[Observacao Bloqueia] varchar(255) NULL,
+[criterio] varchar(100) NULL,
+[BuscaRapida] varchar(100) NULL,
+[CNPJ] varchar(20) NULL,
+[Codigo] int NULL,
+[Email] varchar(255) NULL,
+[IBGE_Municipio] decimal(18,4) NULL,
+[Inscricao_Estadual] varchar(20) NULL,
+[Logradouro] varchar(255) NULL,
+[Municipio] decimal(18,4) NULL,
+[Nome] varchar(100) NULL,
+[TipoCliente] int NULL,
+[TipoDestinatario] int NULL,
+[UF] varchar(2) NULL,
+CONSTRAINT [PK_Clientes] PRIMARY KEY ([Código])
+)
+GO
+CREATE TABLE [Clientes Local] (
+[Novo] decimal(18,4) NULL,
+[IBGE UF] varchar(2) NULL,
+[Estado] varchar(50) NULL,
+[IBGE Municipio] decimal(18,4) NULL,
+[Cidade] varchar(100) NULL
+)
+GO
+CREATE TABLE [Coletores] (
+[Coletor] varchar(100) NULL,
+[Código Garçom] int NULL,
+[Data] datetime NULL,
+[Setor] varchar(100) NULL,
+[X64] decimal(18,4) NULL,
+[Mesa Agrupada] varchar(100) NULL,
+[Cobrar Serviço] bit NULL DEFAULT 0,
+[Contador Inteiros] int NULL,
+[Código Produto] float NULL,
+[Mesa] int NULL,
+[Minuto] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Nº Controle] int NULL,
+[Número Pessoas] int NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Reserva] varchar(100) NULL,
+[Situação] varchar(100) NULL
+)
+GO
+CREATE TABLE [Combo] (
+[codigo] float NULL,
+[DataAtualizacao] datetime NULL,
+[CodigoLoja] int NULL,
+[Descricao] varchar(255) NULL,
+[ValorDesconto] decimal(18,4) NULL,
+[Operador] varchar(100) NULL,
+[QuantidadeItens] decimal(18,4) NULL,
+[codigoSubGrupo] int NULL,
+[selecionado] bit NULL DEFAULT 0,
+[DescricaoSubGrupo] varchar(255) NULL,
+[Código Loja] int NULL
+)
+GO
+CREATE TABLE [ComboEstoque] (
+[CODIGOCOMBO] int NULL,
+[CODIGOLOJA] int NULL,
+[Data Atualização] datetime NULL,
+[CodigoSubGrupo] int NULL,
+[CodigoEstoque] decimal(18,4) NULL,
+[e] varchar(100) NULL
+)
+GO
+CREATE TABLE [ComboSubgrupo] (
+[CODIGOCOMBO] int NULL,
+[CODIGOLOJA] int NULL,
+[CodigoSubGrupo] int NULL,
+[QuantidadeItens] decimal(18,4) NULL,
+[c] varchar(100) NULL
+)
+GO
+CREATE TABLE [CombosVendidos local] (
+[ID] int IDENTITY(1,1) NOT NULL,
+[ControleCombo] int NULL,
+[NSU] decimal(18,4) NULL,
+[NumLoja] int NULL,
+[NumSerieECF] varchar(100) NULL,
+[COO] int NULL,
+[CupomFiscal] decimal(18,4) NULL,
+[NFe] varchar(100) NULL,
+[PED] varchar(100) NULL,
+[CNFM] varchar(100) NULL,
+[DataVenda] datetime NULL,
+[CodigoCombo] int NULL,
+[ValorDesconto] decimal(18,4) NULL,
+[NomeCaixa] varchar(100) NULL,
+[NumCaixa] int NULL,
+[Setor] varchar(100) NULL,
+[Gravar em Moviment] varchar(100) NULL,
+[GuidVenda] varchar(50) NULL,
+CONSTRAINT [PK_CombosVendidos local] PRIMARY KEY ([ID])
+)
+GO
+CREATE TABLE [CombosVendidosItens Local] (
+[ComboVendidoId] int NULL,
+[NumItem] varchar(100) NULL,
+[ComboId] int NULL,
+[CodigoProduto] int NULL,
+[Valor] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[CodigoSubgrupo] int NULL,
+[ControleCombo] int NULL,
+[Gravar em Moviment] varchar(100) NULL,
+[NumLoja] int NULL,
+[NumCaixa] int NULL,
+[ChaveCombo] varchar(255) NULL,
+[GuidVenda] varchar(50) NULL
+)
+GO
+CREATE TABLE [Comissões] (
+[Código Vendedor] int NULL,
+[Data/Hora Vencimento] datetime NULL,
+[Nº Cupom] int NULL,
+[Valor] decimal(18,4) NULL,
+[Operador] varchar(100) NULL,
+[Período] varchar(100) NULL,
+[Repique] decimal(18,4) NULL,
+[Entrega] decimal(18,4) NULL,
+[Balcão] varchar(100) NULL,
+[Loja] int NULL,
+[Nº Caixa] int NULL,
+[Data Caixa] datetime NULL,
+[Comissões Local] decimal(18,4) NULL,
+[C] varchar(100) NULL,
+[Retirada Balcão] decimal(18,4) NULL,
+[Tempo Total Entrega] decimal(18,4) NULL,
+[Tempo Entrega] int NULL,
+[Tempo Preparo] int NULL,
+[Tempo Combinado] int NULL,
+[Código Cliente] int NULL,
+[Garçom] varchar(100) NULL
+)
+GO
+CREATE TABLE [Comissões Local] (
+[ValorPIS] decimal(18,4) NULL,
+[Valor] decimal(18,4) NULL,
+[Repique] decimal(18,4) NULL,
+[Entrega] decimal(18,4) NULL,
+[Entrega_Programada] decimal(18,4) NULL,
+[Código Vendedor] int NULL,
+[Nº Cupom] int NULL,
+[Data Caixa] datetime NULL
+)
+GO
+CREATE TABLE [Composições] (
+[Código Composição] int NULL,
+[Quantidade] decimal(18,4) NULL,
+[Código Composto] int NULL,
+[LOJA] int NULL,
+[Contador] int IDENTITY(1,1) NOT NULL,
+[Código] int NULL,
+[Produto] varchar(100) NULL,
+[Exibir Venda] bit NULL DEFAULT 0,
+[Não] varchar(100) NULL,
+[foi] varchar(100) NULL,
+[possível] varchar(100) NULL,
+[completar] varchar(100) NULL,
+[a] varchar(100) NULL,
+[importação] int NULL,
+[Código Produto] float NULL,
+[Abate Produto Happy Hour] varchar(100) NULL,
+[Atualizacao Preço] decimal(18,4) NULL,
+[Atualização Não exibir no Cardápio] varchar(100) NULL,
+[Auditoria] varchar(100) NULL,
+[Bloquear Preço] bit NULL DEFAULT 0,
+[Botao Touch Cor 1] varchar(100) NULL,
+[Botao Touch Cor 2] varchar(100) NULL,
+[Botao Touch Cor 3] varchar(100) NULL,
+[CFOP] varchar(100) NULL,
+[COD_NCM] int NULL,
+[CST] varchar(100) NULL,
+[Cobrar Consumação] bit NULL DEFAULT 0,
+[Cobrar Serviço] bit NULL DEFAULT 0,
+[Codigo Happy Hour] int NULL,
+[Complemento] varchar(255) NULL,
+[Créditos] decimal(18,4) NULL,
+[Código Fornecedor] int NULL,
+[Código Referência] int NULL,
+[Data Atualização] datetime NULL,
+[Data Atualização Não Exibir no Cardápio] datetime NULL,
+[Data Última Compra] datetime NULL,
+[Desconto Automatico] varchar(100) NULL,
+[Descrição Produto] varchar(255) NULL,
+[Dividido por] varchar(100) NULL,
+[Encomendado] varchar(100) NULL,
+[Estoque Online] bit NULL DEFAULT 0,
+[Exibe Adicional] bit NULL DEFAULT 0,
+[Exibe Adicional em Cascata] bit NULL DEFAULT 0,
+[Exige Observação] varchar(255) NULL,
+[Fornecedor] varchar(100) NULL,
+[Grupo] varchar(100) NULL,
+[IAT] varchar(100) NULL,
+[IPI] decimal(18,4) NULL,
+[IPPT] varchar(100) NULL,
+[Imposto] decimal(18,4) NULL,
+[Imprimir Boqueta] varchar(100) NULL,
+[Imprimir Monitor] varchar(100) NULL,
+[Imprimir Ticket 1 a 1] varchar(100) NULL,
+[Integracao Chopp Control] varchar(100) NULL,
+[Integracao Digitot] varchar(100) NULL,
+[Inventario no Fechamento] varchar(100) NULL,
+[Local Impressão] varchar(100) NULL,
+[Mais Vendidos] varchar(100) NULL,
+[Margem Lucro] decimal(18,4) NULL,
+[Medidor Fluxo Digitot] varchar(100) NULL,
+[Menor de Idade] varchar(100) NULL,
+[Nao Vendavel] varchar(100) NULL,
+[Nao Vender Adicional] bit NULL DEFAULT 0,
+[Nome Produto] varchar(100) NULL,
+[Novo Preço] decimal(18,4) NULL,
+[Não Exibir no Cardápio] bit NULL DEFAULT 0,
+[Operador] varchar(100) NULL,
+[Ordem Mais Vendidos] varchar(100) NULL,
+[Ordem Touch] varchar(100) NULL,
+[Periodicidade Inventario] varchar(100) NULL,
+[Permitir Venda Fracionada] bit NULL DEFAULT 0,
+[Pesável] varchar(100) NULL,
+[Plano de Contas] varchar(100) NULL,
+[Plano de Contas2] varchar(100) NULL,
+[Pontos] varchar(100) NULL,
+[Pontos Para Troca] varchar(100) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Preço Venda] decimal(18,4) NULL,
+[Processado] bit NULL DEFAULT 0,
+[Produto Composto] bit NULL DEFAULT 0,
+[Produto Happy Hour] varchar(100) NULL,
+[Promo Data Fim] datetime NULL,
+[Promo Data Inicio] datetime NULL,
+[Promo Domingo] varchar(100) NULL,
+[Promo Habilitado] varchar(100) NULL,
+[Promo Hora Fim] varchar(100) NULL,
+[Promo Hora Inicio] varchar(100) NULL,
+[Promo Percentual] varchar(100) NULL,
+[Promo Preço] decimal(18,4) NULL,
+[Promo Quarta] varchar(100) NULL,
+[Promo Quinta] varchar(100) NULL,
+[Promo Sabado] varchar(100) NULL,
+[Promo Segunda] varchar(100) NULL,
+[Promo Sexta] varchar(100) NULL,
+[Promo Terça] varchar(100) NULL,
+[Quantidade Estoque] decimal(18,4) NULL,
+[Quantidade Maxima Adicionais] decimal(18,4) NULL,
+[Quantidade Mínima] decimal(18,4) NULL,
+[Quantidade Venda] decimal(18,4) NULL,
+[Receita] varchar(100) NULL,
+[Redução ICMS] decimal(18,4) NULL,
+[Setor] varchar(100) NULL,
+[Subgrupo] varchar(100) NULL,
+[Tecla Terminal] varchar(100) NULL,
+[Tempo Adicional Entrega] varchar(100) NULL,
+[Texto Botao Pocket] varchar(255) NULL,
+[Texto Botão Touch] varchar(255) NULL,
+[Texto Fiscal] varchar(255) NULL,
+[Tributo] varchar(100) NULL,
+[Tributo Compra] varchar(100) NULL,
+[Um Adicional] bit NULL DEFAULT 0,
+[Unidade] varchar(100) NULL,
+[Unidade Compra] varchar(100) NULL,
+[Validade1] varchar(100) NULL,
+[Validade2] varchar(100) NULL,
+[Vender Apenas em Promo] varchar(100) NULL,
+[contabilizar_ticket_medio] varchar(100) NULL,
+[linha_wisr] varchar(100) NULL,
+[Código Loja] int NULL,
+[CFOP_Venda] varchar(100) NULL,
+[COFINS] decimal(18,4) NULL,
+[COFINS_Per_Entrada] decimal(18,4) NULL,
+[COFINS_Tipo_Calculo] varchar(100) NULL,
+[COFINS_Tipo_Calculo_Entrada] varchar(100) NULL,
+[COFINS_Valor_Entrada] decimal(18,4) NULL,
+[COFINS_valor] decimal(18,4) NULL,
+[CSOSN] bit NULL DEFAULT 0,
+[CSOSN_Entrada] bit NULL DEFAULT 0,
+[CST_COFINS] varchar(100) NULL,
+[CST_COFINS_Entrada] varchar(100) NULL,
+[CST_CSOSN_Venda] decimal(18,4) NULL,
+[CST_PIS] varchar(100) NULL,
+[CST_PIS_Entrada] varchar(100) NULL,
+[CodServicoAbrasf] decimal(18,4) NULL,
+[CodigoExportacao] int NULL,
+[CodigoNaturezaReceita] int NULL,
+[ExibirComoAdicional] bit NULL DEFAULT 0,
+[ExibirComoHappyHour] bit NULL DEFAULT 0,
+[ExigibilidadeISS] varchar(100) NULL,
+[IndicadorIncentivoFiscal] bit NULL DEFAULT 0,
+[NaturezaOperacaoISSQN] varchar(100) NULL,
+[PERMITE_NUMIDENTIFICACAO] bit NULL DEFAULT 0,
+[PER_REDUCAO_BC_ICMS] decimal(18,4) NULL,
+[PIS] decimal(18,4) NULL,
+[PIS_Per_Entrada] decimal(18,4) NULL,
+[PIS_Tipo_Calculo] varchar(100) NULL,
+[PIS_Tipo_Calculo_Entrada] varchar(100) NULL,
+[PIS_Valor_Entrada] decimal(18,4) NULL,
+[PIS_valor] decimal(18,4) NULL,
+[Quantidade Minima Adicionais] decimal(18,4) NULL,
+[TIPO_ITEM] varchar(100) NULL,
+[UtilizaCodigoBarras] bit NULL DEFAULT 0,
+CONSTRAINT [PK_Composições] PRIMARY KEY ([Contador])
+)
+GO
+CREATE TABLE [Conciliação de Caixa] (
+[Data/Hora Abertura] datetime NULL,
+[Loja] int NULL,
+[Período] varchar(100) NULL,
+[Operador Abertura] varchar(100) NULL,
+[Operador Fechamento] varchar(100) NULL,
+[Data/Hora Fechamento] datetime NULL,
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Valor Banco Dados] decimal(18,4) NULL,
+[Valor Apurado] decimal(18,4) NULL,
+[Conciliado] decimal(18,4) NULL,
+[Controle] int IDENTITY(1,1) NOT NULL,
+[Tipo Pagamento] varchar(100) NULL,
+[Valor Apurado Original] decimal(18,4) NULL,
+CONSTRAINT [PK_Conciliação de Caixa] PRIMARY KEY ([Controle])
+)
+GO
+CREATE TABLE [Conciliação de Caixa Local] (
+[Valor Apurado] decimal(18,4) NULL,
+[Valor Banco Dados] decimal(18,4) NULL,
+[Valor Apurado Original] decimal(18,4) NULL,
+[Tipo Pagamento] varchar(100) NULL,
+[Informativo_Cancelamento] decimal(18,4) NULL,
+[Gravar em Moviment] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [CONFIG_PEDIDO_VENDA] (
+[PRIORIDADE_NOTA_1] int NULL,
+[PRIORIDADE_NOTA_2] int NULL,
+[PRIORIDADE_NOTA_3] int NULL,
+[PRIORIDADE_NOTA_4] int NULL,
+[CTR_COMODATO_QTD_DIAS_ANTECEDENCIA] decimal(18,4) NULL,
+[CobrarTaxaEntregaComoFrete] bit NULL DEFAULT 0,
+[ModalidadeFrete] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Configura Ini] (
+[Inteiro] varchar(100) NULL,
+[Arquivo] text NULL,
+[Chave] varchar(255) NULL,
+[Grupo] varchar(100) NULL,
+[Valor] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [ConfiguracaoAmbienteNFCe] (
+[Ambiente] varchar(100) NULL,
+[Configuracao] varchar(100) NULL,
+[UF] varchar(2) NULL,
+[Valor] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [ConfiguracaoAmbienteNFe] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [ConfiguracaoImpostoWelsaren] (
+[Imposto] decimal(18,4) NULL,
+[CodigoLoja] int NULL
+)
+GO
+CREATE TABLE [Configurações Cartão] (
+[Cartão Pré Pago] varchar(100) NULL,
+[Bloquear Cartão Após Venda] varchar(100) NULL,
+[Busca Por Telefone na Portaria] int NULL,
+[Cadastrar Mala Direta] varchar(100) NULL,
+[Cadastro de Portaria] int NULL,
+[Cobrar Consumação] bit NULL DEFAULT 0,
+[Cobrar Serviço Sobre Consumação Mínima] varchar(100) NULL,
+[Consumação Individual por Cartão] varchar(100) NULL,
+[Controle de Menor Idade] int NULL,
+[Enter Para Agrupamento] varchar(100) NULL,
+[Entrar Mapa Sem Perguntar] varchar(100) NULL,
+[Entregar na Mesa] int NULL,
+[Exibir Nomes Recebimento] varchar(100) NULL,
+[Foto Portaria] int NULL,
+[Gerar Cartão Automático] varchar(100) NULL,
+[Happy Hour Ativado] varchar(100) NULL,
+[Happy Hour Fim] varchar(100) NULL,
+[Happy Hour Inicio] varchar(100) NULL,
+[Imprimir Conferência no Recebimento Pré Pago] varchar(100) NULL,
+[Imprimir Free Pass] varchar(100) NULL,
+[Imprimir Nome Cliente no Ponto Produção] varchar(100) NULL,
+[Imprimir Tickets 1 a 1 Cartão] varchar(100) NULL,
+[Ingresso Obrigatório Portaria] int NULL,
+[Liberar Micro Terminal] varchar(100) NULL,
+[Limite Consumo] varchar(100) NULL,
+[Limpar Cadastro Portaria no Abatimento Pré Pago] varchar(100) NULL,
+[Necessário Gerar Cartões] varchar(100) NULL,
+[Numeracão Cartão Restrita Inicio] varchar(100) NULL,
+[Numeração Cartão Restrita Fim] varchar(100) NULL,
+[Não Cobrar Serviço Abaixo Consumação] varchar(100) NULL,
+[Não Exibir Total Cartão] bit NULL DEFAULT 0,
+[Palavra Chave Free Pass] varchar(255) NULL,
+[RG Obrigatório Portaria] int NULL,
+[Valor Consumação Homem] decimal(18,4) NULL,
+[Valor Consumação Mulher] decimal(18,4) NULL,
+[Valor Limite Homem] decimal(18,4) NULL,
+[Valor Limite Mulher] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Configurações Compras] (
+[Atualizar Custo dos Produtos Compostos] decimal(18,4) NULL,
+[Enviar Pedido Email] bit NULL DEFAULT 0,
+[Nome do Email] varchar(255) NULL,
+[e-mail] varchar(255) NULL,
+[smtp] varchar(100) NULL,
+[smtp Senha] varchar(100) NULL,
+[smtp Usuario] varchar(100) NULL
+)
+GO
+CREATE TABLE [Configurações Conta] (
+[Alertar Repique Dinheiro] varchar(100) NULL,
+[Asterisco Recebe] varchar(100) NULL,
+[Contra Vale Obrigatório] varchar(100) NULL,
+[EnderecoAlerj] varchar(255) NULL,
+[EnderecoProcon] varchar(255) NULL,
+[Exibir Frações na Conta] varchar(100) NULL,
+[Exibir Mensagem Troco] varchar(255) NULL,
+[Exibir Primeiro Pedido] varchar(100) NULL,
+[Exibir Tempo Permanência] int NULL,
+[Exibir Todos Atendentes na Conta] varchar(100) NULL,
+[Fechar Conta  Operador] varchar(100) NULL,
+[Identifica Consumidor] int NULL,
+[Imprime Cupom Como Senha Expandido] varchar(100) NULL,
+[Imprime Observacao do Produto] varchar(255) NULL,
+[Imprime Produto 2 Linhas] varchar(100) NULL,
+[Imprimir Comprovante Pagamento] varchar(100) NULL,
+[Imprimir Divisão Conta] varchar(100) NULL,
+[Imprimir Frase Serviço Não Obrigatório] varchar(100) NULL,
+[Imprimir Produtos Preço Zero] bit NULL DEFAULT 0,
+[Imprimir Via Cliente Conta Assinada] varchar(100) NULL,
+[ImprimirSomenteNomeESaldoParaRecebimentoAssinada] varchar(100) NULL,
+[ImprimirValoresConferenciaConta] decimal(18,4) NULL,
+[Mensagem Promocional Linha 1] varchar(255) NULL,
+[Mensagem Promocional Linha 2] varchar(255) NULL,
+[Mensagem Promocional Linha 3] varchar(255) NULL,
+[Máximo Valor Repique] decimal(18,4) NULL,
+[Não Permitir Fechamento F4] varchar(100) NULL,
+[Não Permitir Fechamento F5] varchar(100) NULL,
+[Número Pessoas Padrão Conta] int NULL,
+[Pedir Dados Cheque] varchar(100) NULL,
+[Pedir Senha Reabertura de Conta] varchar(100) NULL,
+[PerguntarDesejaImprimirProdutosPontoProducao] varchar(100) NULL,
+[Permitir Receber Sem Imprimir Conferência] varchar(100) NULL,
+[Permitir Receber Sem Imprimir Produtos] varchar(100) NULL,
+[Senha Para Receber Sem Serviço] varchar(100) NULL,
+[Senha para Fechar F6] varchar(100) NULL,
+[TelefoneAlerj] varchar(20) NULL,
+[TelefoneProcon] varchar(20) NULL,
+[Texto Identifica Consumidor] varchar(255) NULL,
+[Valor Mínimo Contra Vale] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Configurações Controles] (
+[GeraBlocoHMensal] varchar(100) NULL,
+[GeraBlocoHFev] varchar(100) NULL,
+[Obrigatoriedade_Regiao] bit NULL DEFAULT 0,
+[Bloqueia Produto] decimal(18,4) NULL,
+[Bloqueia Especial] decimal(18,4) NULL,
+[Bloqueia Motivo Almoxarifado] decimal(18,4) NULL,
+[Bloqueia Composição] decimal(18,4) NULL,
+[LancarDespedicioCancelamentoItem] varchar(100) NULL,
+[BaixarDespedicioFechamentoCaixa] bit NULL DEFAULT 0,
+[Bloqueia Unidades] varchar(100) NULL,
+[Adicionar_Cliente_Assinada_com_Tecla_Enter] int NULL,
+[Controle de Fidelidade] int NULL,
+[Copia Dados Local] varchar(100) NULL,
+[Exibir Mensagem Pendura Bloqueada Delivery] bit NULL DEFAULT 0,
+[Fornecedor Obrigatório no Cadastro de Produtos] varchar(100) NULL,
+[Habilita Copa 10] bit NULL DEFAULT 0,
+[Habilita Copa 4] bit NULL DEFAULT 0,
+[Habilita Copa 5] bit NULL DEFAULT 0,
+[Habilita Copa 6] bit NULL DEFAULT 0,
+[Habilita Copa 7] bit NULL DEFAULT 0,
+[Habilita Copa 8] bit NULL DEFAULT 0,
+[Habilita Copa 9] bit NULL DEFAULT 0,
+[ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal] bit NULL DEFAULT 0,
+[Não Usar Tela Balcão] bit NULL DEFAULT 0,
+[Não Usar Tela Cartão] bit NULL DEFAULT 0,
+[Não Usar Tela Delivery] bit NULL DEFAULT 0,
+[Não Usar Tela Mesas] bit NULL DEFAULT 0,
+[Permitir Alterar Preço Compra Produto Composto] decimal(18,4) NULL,
+[Receber_Com_Enter_telas_Touch] varchar(100) NULL,
+[Solicitar_Sangria] bit NULL DEFAULT 0,
+[Teclado_Virtual_Para_Buscar_Cliente_Assinada] int NULL,
+[Usar Busca de Cliente por Loja] bit NULL DEFAULT 0,
+[Valor_Sangria] decimal(18,4) NULL,
+[contabilizar_ticket_medio_produto] decimal(18,4) NULL,
+[senha_teclado_virtual] int NULL,
+[ticket_medio_na_tela] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Configurações Entrega] (
+[Ja Converteu Taxa de Entrega em Quantidade] decimal(18,4) NULL,
+[Taxa de Entrega por Quantidade] decimal(18,4) NULL,
+[EP_MSG_CUPOM_CLIENTE] varchar(100) NULL,
+[EP_SINAL_MINIMO_OBRIGATORIO] decimal(18,4) NULL,
+[Alerta Historico Cliente] varchar(255) NULL,
+[Avisar Aniversariante do Mes] int NULL,
+[Avisar Cliente Inativo] bit NULL DEFAULT 0,
+[Avisar Pontos do Cliente] decimal(18,4) NULL,
+[Esta é a Central] varchar(100) NULL,
+[Habilitar Entrega Programada] bit NULL DEFAULT 0,
+[Habilitar Pedido em Espera] bit NULL DEFAULT 0,
+[Identificador de Chamadas] int NULL,
+[Imprimir Comprovante Troco no Caixa] bit NULL DEFAULT 0,
+[Imprimir Cupom na Expedição] bit NULL DEFAULT 0,
+[Imprimir Dados Cliente no Pedido] bit NULL DEFAULT 0,
+[Imprimir Produtos Desagrupados] bit NULL DEFAULT 0,
+[Imprimir Todos Produtos no Relançamento] bit NULL DEFAULT 0,
+[Imprimir_Conferencia_Expedicao_Pedido] bit NULL DEFAULT 0,
+[Imprimir_Conferencia_Finalizacao] bit NULL DEFAULT 0,
+[Muda Cor Faltando Quanto para Hora Combinada] decimal(18,4) NULL,
+[Muda Cor Faltando Quanto para Padrão] decimal(18,4) NULL,
+[Numero Loja Central] int NULL,
+[Numero de Pedidos Entregue no Tempo Padrão] int NULL,
+[Nº Dias Cliente Inativo] int NULL,
+[Pedir Cartão de Crédito do Cliente] bit NULL DEFAULT 0,
+[Pedir Operador] bit NULL DEFAULT 0,
+[Quantidade Taxa Entrega Padrao] decimal(18,4) NULL,
+[Serial Identificador] varchar(100) NULL,
+[Taxa Entrega] varchar(100) NULL,
+[Taxa Entrega Porcentagem] decimal(18,4) NULL,
+[Tempo Adicional para Pedidos] varchar(100) NULL,
+[Tempo Entrega Padrão] varchar(100) NULL,
+[Tempo Limite Padrão] decimal(18,4) NULL,
+[Tempo Retorno Entregador] int NULL,
+[Usar Cadastro de Bairros] bit NULL DEFAULT 0,
+[Usar Cadastro de Ruas e CEP] bit NULL DEFAULT 0,
+[Usar Central de Entregas] bit NULL DEFAULT 0,
+[Usar Controle de Tempo de Pedidos] bit NULL DEFAULT 0,
+[Codigo] float NULL,
+[Forma de Pagamento] varchar(100) NULL,
+[Nome Cartão] varchar(100) NULL,
+[Nome Ticket] varchar(100) NULL,
+[Valor] decimal(18,4) NULL,
+[PagamentoTef] varchar(100) NULL
+)
+GO
+CREATE TABLE [Configurações Fechamento Caixa] (
+[DataNFeInsumo] datetime NULL,
+[Zerar Numero Cupom] decimal(18,4) NULL,
+[Caixa] int NULL,
+[GerarArquivoFechamentoMDB] bit NULL DEFAULT 0,
+[Arquivo] text NULL,
+[Atualizar Preço de Compra na Importação] decimal(18,4) NULL,
+[Baixar Estoque Local] varchar(100) NULL,
+[Conciliação Caixa] int NULL,
+[Controle de Envio de Fechamento Para Central] int NULL,
+[Copia 2 FTP] varchar(100) NULL,
+[Copia 3 FTP] varchar(100) NULL,
+[Copia Subdiretorio 2 FTP] varchar(100) NULL,
+[Copia Subdiretorio 3 FTP] varchar(100) NULL,
+[FTP] varchar(100) NULL,
+[Fechamento Arquivo] text NULL,
+[GeraNFeReclassProd] varchar(100) NULL,
+[Imprime Zera Caixa] bit NULL DEFAULT 0,
+[Imprimir Detalhes de Assinadas] varchar(255) NULL,
+[Imprimir Detalhes de Comissoes] varchar(255) NULL,
+[Imprimir Detalhes de Contas Canceladas] varchar(255) NULL,
+[Imprimir Detalhes de Contas Reimpressas] varchar(255) NULL,
+[Imprimir Detalhes de Cortesias] varchar(255) NULL,
+[Imprimir Detalhes de Créditos] varchar(255) NULL,
+[Imprimir Detalhes de Cupons Recebidos] varchar(255) NULL,
+[Imprimir Detalhes de Produtos Cancelados] varchar(255) NULL,
+[Imprimir Detalhes de Produtos Vendidos] varchar(255) NULL,
+[Imprimir Detalhes de Produtos Vendidos Código] int NULL,
+[Imprimir Detalhes de Produtos Vendidos Fornecedores] varchar(255) NULL,
+[Imprimir Detalhes de Sangrias] varchar(255) NULL,
+[Imprimir Detalhes de Ticket Medio] varchar(255) NULL,
+[Imprimir Detalhes de Total de Vendas por Setor] bit NULL DEFAULT 0,
+[Imprimir Detalhes de Venda Hora] varchar(255) NULL,
+[Manter Vendas Local] varchar(100) NULL,
+[Numero de Fechamentos Pendentes Permitido] int NULL,
+[Não Visualizar Fechamento] varchar(100) NULL,
+[Permitir Preenchimento do Bordero Automatico] varchar(100) NULL,
+[Reduzido] varchar(100) NULL,
+[Subdiretorio FTP] varchar(100) NULL
+)
+GO
+CREATE TABLE [Configurações Fidelidade] (
+[Servidor] varchar(100) NULL,
+[Banco] varchar(100) NULL,
+[Usuario] varchar(100) NULL,
+[Senha] varchar(100) NULL
+)
+GO
+CREATE TABLE [Configurações Geral] (
+[CFOP Substituicao] varchar(100) NULL,
+[CFOP Tributado] varchar(100) NULL,
+[cfop_servico] varchar(100) NULL,
+[Versão Sistema] varchar(100) NULL,
+[Nº Loja] int NULL,
+[Serie BNF] varchar(100) NULL,
+[Numero Inicio BNF] int NULL,
+[Numero Fim BNF] int NULL,
+[simples estadual] decimal(18,4) NULL,
+[Bairro] varchar(100) NULL,
+[CFOP Cortesia] varchar(100) NULL,
+[CFOP Devolucao] varchar(100) NULL,
+[CIB] varchar(100) NULL,
+[ConcessaoDF] varchar(100) NULL,
+[DDD] varchar(100) NULL,
+[Email] varchar(255) NULL,
+[EnderecoCliFinalNaNfeRetornoComodato] varchar(255) NULL,
+[EnderecoCliFinalNaNfeRetornoConsignacao] varchar(255) NULL,
+[Galetos] varchar(100) NULL,
+[Mensagem Simples ICMS] varchar(255) NULL,
+[Mensagem Simples ICMS 2] varchar(255) NULL,
+[Natureza Operacao] varchar(100) NULL,
+[Nota Fiscal Avulsa] varchar(100) NULL,
+[País] varchar(100) NULL,
+[Pedir Dados Consumidor ECF] varchar(100) NULL,
+[Pedir Dados Consumidor NFD] varchar(100) NULL,
+[Sodexho] varchar(100) NULL,
+[Subserie BNF] varchar(100) NULL
+)
+GO
+CREATE TABLE [Configurações MelneLix] (
+[Usuario] varchar(100) NULL,
+[Senha] varchar(100) NULL,
+[UsuarioProxy] varchar(100) NULL,
+[SenhaProxy] varchar(100) NULL,
+[DominioProxy] varchar(100) NULL
+)
+GO
+CREATE TABLE [Configurações Periféricos] (
+[Porta ECF] int NULL,
+[Modelo ECF] varchar(100) NULL,
+[Checar Venda Bruta] decimal(18,4) NULL,
+[Caminho TEF Discado] varchar(255) NULL,
+[Caminho TEF Dedicado] varchar(255) NULL,
+[Número Vias TEF] int NULL,
+[Caminho TEF Hipercard] varchar(255) NULL,
+[BalancaProtoloco] varchar(100) NULL,
+[Balança Bits de Dados] varchar(100) NULL,
+[Balança Bits de Parada] varchar(100) NULL,
+[Balança Bits por Segundo] varchar(100) NULL,
+[Balança Paridade] varchar(100) NULL,
+[Balança Porta Serial] int NULL,
+[CaminhoArquivoIntegracaoCatraca] text NULL,
+[CodigoEmpresaTEF] int NULL,
+[Controle Abertura Gaveta] int NULL,
+[Dividir Vários Cupons Para Cartão Crédito] varchar(100) NULL,
+[ECF Restaurante] varchar(100) NULL,
+[Emitir Z Fechamento Caixa] bit NULL DEFAULT 0,
+[G-ECF Remoto] varchar(100) NULL,
+[IPServidorTEF] varchar(100) NULL,
+[Imprimir Conferência Produtos] varchar(100) NULL,
+[ImprimirRelatoriosImpressoraCaixa] bit NULL DEFAULT 0,
+[MascaraIntegracaoCatraca] varchar(100) NULL,
+[Modelo Display Torre Cliente] varchar(100) NULL,
+[Modelo Etiqueta Balança] varchar(100) NULL,
+[Modelo Gaveta] varchar(100) NULL,
+[Modelo PinPad Pendura] varchar(100) NULL,
+[Não Aceitar Preço Zero] bit NULL DEFAULT 0,
+[Não Imprimir Código Interno Cupom] int NULL,
+[RecebimentoComanda] varchar(100) NULL,
+[Senha Abertura Gaveta] varchar(100) NULL,
+[Serial Display Torre Cliente] varchar(100) NULL,
+[Serial PinPad Pendura] varchar(100) NULL,
+[TEF Dedicado] varchar(100) NULL
+)
+GO
+CREATE TABLE [Configurações Rede] (
+[Seletor de Webservice] varchar(100) NULL,
+[Usar Web Service] bit NULL DEFAULT 0,
+[Bloquear Pedido Pendente] varchar(100) NULL,
+[Digitacao por Codigo no Touch] int NULL,
+[Gravar Cancelamentos Histórico F9 Balcão] varchar(255) NULL,
+[Imprimir Bar Balcão] bit NULL DEFAULT 0,
+[Imprimir Conferência de Produtos ao Suspender Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa10 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa2 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa3 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa4 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa5 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa6 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa7 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa8 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa9 Balcão] bit NULL DEFAULT 0,
+[Imprimir Cozinha Balcão] bit NULL DEFAULT 0,
+[Imprimir Tickets 1 a 1 Balcão] bit NULL DEFAULT 0,
+[Imprimir Todos Produtos no Relançamento] bit NULL DEFAULT 0,
+[MotivoCancelamentoTouchScreen] varchar(255) NULL,
+[Não Usar Observação em Touch] bit NULL DEFAULT 0,
+[Palavra Chave Ticket 1 a 1] decimal(18,4) NULL,
+[Pedir Senha Cancelamentos F8 Balcão] bit NULL DEFAULT 0,
+[Pedir Senha Cancelamentos F9 Balcão] bit NULL DEFAULT 0,
+[PedirAtendenteAgente] bit NULL DEFAULT 0,
+[Perguntar Nomes Recebimento Balcão] varchar(100) NULL,
+[Solicitar_CPF_No_Recebimento_Touch] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [Configurações Vendas] (
+[Regime Especial] decimal(18,4) NULL,
+[Aplicar Desconto Padrão Somente Subtotal] decimal(18,4) NULL,
+[Baixar Estoque On Line] varchar(100) NULL,
+[Bloquear Enter Para Mapa] varchar(100) NULL,
+[Busca Padrão Pendura] varchar(100) NULL,
+[Checar Importação Clientes] int NULL,
+[Checar Importação Funcionários] int NULL,
+[Checar Importação Tabela Produtos] int NULL,
+[Cobrar Frações Pelo Preço Maior] decimal(18,4) NULL,
+[Cobrar Serviço] bit NULL DEFAULT 0,
+[Controle de Tablita] int NULL,
+[Cortesia Exclusiva] varchar(100) NULL,
+[Enter Para Cardápio] varchar(100) NULL,
+[GravarServicoComoProduto] varchar(100) NULL,
+[ImpressaoPendente] varchar(100) NULL,
+[Imprimir Cabeçalho Nos Pedidos] varchar(100) NULL,
+[Imprimir Comprovante Cancelamento F9] varchar(100) NULL,
+[Imprimir Comprovante de Transferência de Item] varchar(100) NULL,
+[Numeração Mesa Restrita Fim] varchar(100) NULL,
+[Numeração Mesa Restrita Inicio] varchar(100) NULL,
+[Não Carrega Ultimo Atendente] varchar(100) NULL,
+[Não Imprimir Produtos F3] varchar(100) NULL,
+[Número Dias Conta Assinada] int NULL,
+[Ocultar Detalhes Mapa] varchar(255) NULL,
+[Optar Por Repique] varchar(100) NULL,
+[Pede Senha do Atendente] varchar(100) NULL,
+[Pedir Atendente] varchar(100) NULL,
+[Pedir Senha para Transferência de Item] varchar(100) NULL,
+[PedirSomenteCPF] varchar(20) NULL,
+[Procurar Observação Pelo Código] int NULL,
+[RS_Obriga_ID_Consumidor] int NULL,
+[Senha Para Cancelamentos] varchar(100) NULL,
+[Senha Para Conta Assinada] varchar(100) NULL,
+[Senha Para Cortesia] varchar(100) NULL,
+[Tecla de Atalho sem Quantidade] decimal(18,4) NULL,
+[Texto Serviço] varchar(255) NULL,
+[Trazer Itens Como Transferidos] varchar(100) NULL,
+[Usar Leitor Código Barras] float NULL,
+[Usar Observações por Subgrupo] varchar(255) NULL,
+[Valor Serviço] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [ConfiguracoesFidelidadeWEB] (
+[TokenServico] varchar(100) NULL,
+[RedeNome] varchar(100) NULL,
+[DominioId] int NULL,
+[LojaIdFidelidade] decimal(18,4) NULL,
+[AbrirTelaFidelidadeWebAutomaticamente] bit NULL DEFAULT 0,
+[DiasParaConsultarPontos] decimal(18,4) NULL,
+[EnderecoServico] varchar(255) NULL,
+[ExpiracaoPonto] decimal(18,4) NULL,
+[FatorConversaoPontoCompra] decimal(18,4) NULL,
+[FidelidadeWeb] bit NULL DEFAULT 0,
+[ImprimirSaldo] bit NULL DEFAULT 0,
+[PontoDobroSemanaAniversario] bit NULL DEFAULT 0,
+[SaldoPontoRecebimento] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [ConfiguracoesSat] (
+[ImagemLogomarca] varchar(100) NULL,
+[CodigoAtivacao] int NULL,
+[AssinaturaDigitalCNPJ] varchar(20) NULL,
+[SSID] int NULL,
+[codigo] float NULL,
+[lanDNS1] varchar(100) NULL,
+[lanDNS2] varchar(100) NULL,
+[lanGW] varchar(100) NULL,
+[lanIP] varchar(100) NULL,
+[lanMask] varchar(100) NULL,
+[proxy] varchar(100) NULL,
+[proxy_ip] varchar(100) NULL,
+[proxy_senha] varchar(100) NULL,
+[proxy_user] varchar(100) NULL,
+[seg] varchar(100) NULL,
+[tipoInter] int NULL,
+[tipoLan] int NULL,
+[AmbienteTestes] bit NULL DEFAULT 0,
+[ApresentarTextoLeiOlhoNoImposto] bit NULL DEFAULT 0,
+[ArquivoConfig] text NULL,
+[AssinaturaDigitalHomologacao] varchar(100) NULL,
+[CaminhoBackupExtratos] varchar(255) NULL,
+[CaminhoRetornoExtratos] varchar(255) NULL,
+[CnpjEmpresaDesenvolvedora] varchar(20) NULL,
+[CnpjEmpresaDesenvolvedoraHomologacao] varchar(20) NULL,
+[CodigoModelo] varchar(50) NULL,
+[DNS1] varchar(100) NULL,
+[DNS2] varchar(100) NULL,
+[ExibeLogomarca] bit NULL DEFAULT 0,
+[Gateway] varchar(100) NULL,
+[IP] varchar(100) NULL,
+[Mascara] varchar(100) NULL,
+[Modelo] varchar(50) NULL,
+[NomeDLL] varchar(100) NULL,
+[NomeRedeSemFio] varchar(100) NULL,
+[PathLogo] varchar(255) NULL,
+[PerguntarImpressoReduzido] bit NULL DEFAULT 0,
+[ProxyIP] varchar(100) NULL,
+[ProxyPorta] int NULL,
+[ProxySenha] varchar(100) NULL,
+[ProxyTipo] int NULL,
+[ProxyUsuario] varchar(100) NULL,
+[Seguranca] varchar(100) NULL,
+[Senha] varchar(100) NULL,
+[TipoInterfaceRede] int NULL,
+[VersaoLayout] int NULL
+)
+GO
+CREATE TABLE [ConfiguracoesTef] (
+[NomeTef] varchar(100) NULL,
+[TefSelecionado] bit NULL DEFAULT 0,
+[CodigoLoja] int NULL,
+[Estabelecimento] varchar(100) NULL,
+[HabilitarCieloPremia] bit NULL DEFAULT 0,
+[Id] int IDENTITY(1,1) NOT NULL,
+[NumeroTerminal] int NULL,
+[NumeroVias] int NULL,
+[PermitirCreditoParcelado] bit NULL DEFAULT 0,
+[Porta] int NULL,
+[Protocolo] varchar(100) NULL,
+[Servidor] varchar(100) NULL,
+CONSTRAINT [PK_ConfiguracoesTef] PRIMARY KEY ([Id])
+)
+GO
+CREATE TABLE [Conta Corrente Assinada] (
+[Data Operação] datetime NULL,
+[Data Caixa] datetime NULL,
+[Entrada] decimal(18,4) NULL,
+[Saida] decimal(18,4) NULL,
+[Saldo] decimal(18,4) NULL,
+[Nº Cupom] int NULL,
+[Nº Caixa] int NULL,
+[Loja] int NULL,
+[Período] varchar(100) NULL,
+[Nº Caixa Unificado] int NULL,
+[Data Movimento] datetime NULL,
+[COO] int NULL,
+[Ordem Nota Fiscal] int NULL,
+[Deletado] decimal(18,4) NULL,
+[Gravar em Moviment] decimal(18,4) NULL,
+[Entrega_Programada] decimal(18,4) NULL,
+[CANCELAMENTO_VINCULADO] varchar(100) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] varchar(100) NULL,
+[Nº Fechamento] int NULL,
+[N Controle] int NULL,
+[Pre Pago] decimal(18,4) NULL,
+[GuidNfe] varchar(50) NULL,
+[Limite] varchar(100) NULL,
+[Nome Cliente] varchar(100) NULL,
+[Não aceitar Pendura] varchar(100) NULL,
+[Telefone] varchar(20) NULL,
+[Cartao] decimal(18,4) NULL,
+[Código Pagamento] int NULL,
+[Desconto] decimal(18,4) NULL,
+[Forma Pagamento] varchar(100) NULL,
+[Marcar] bit NULL DEFAULT 0,
+[Nº Cupom Entrega] int NULL,
+[Subtotal] decimal(18,4) NULL,
+[Taxa Entrega] varchar(100) NULL,
+[Ticket] bit NULL DEFAULT 0,
+[Tipo Pagamento] bit NULL DEFAULT 0,
+[Valor Original] decimal(18,4) NULL,
+[Bairro] varchar(100) NULL,
+[CEP] varchar(10) NULL,
+[CGC] varchar(100) NULL,
+[CNPJ Empresa] varchar(20) NULL,
+[CPF] varchar(20) NULL,
+[Cartão de Crédito] varchar(100) NULL,
+[Cheque Sem Fundo] varchar(100) NULL,
+[Cidade] varchar(100) NULL,
+[Cliente Especial] varchar(100) NULL,
+[Complemento] varchar(255) NULL,
+[Contador CEP] int NULL,
+[Código Externo] int NULL,
+[Código Segurança Cartão] decimal(18,4) NULL,
+[Código Setor Empresa] int NULL,
+[Código Tipo Funcionário] int NULL,
+[DDD] varchar(100) NULL,
+[Data Atualização] datetime NULL,
+[Data Nascimento] datetime NULL,
+[E-mail] varchar(255) NULL,
+[Endereço] varchar(255) NULL,
+[Estado] varchar(50) NULL,
+[Fax] varchar(20) NULL,
+[Fidelidade] varchar(100) NULL,
+[Homem] bit NULL DEFAULT 0,
+[IBGE Municipio] decimal(18,4) NULL,
+[IBGE UF] varchar(2) NULL,
+[Inscrição Estadual] varchar(20) NULL,
+[Mala Direta] varchar(100) NULL,
+[Nome Empresa] varchar(100) NULL,
+[Nome Setor Empresa] varchar(100) NULL,
+[Nome Tipo Funcionário] varchar(100) NULL,
+[Numero] int NULL,
+[Numero Cracha] int NULL,
+[Nº Cartão] decimal(18,4) NULL,
+[Observação] varchar(255) NULL,
+[Observação Bloqueio] varchar(255) NULL,
+[Operador] varchar(100) NULL,
+[Pontos] varchar(100) NULL,
+[Pontos Acumulados] varchar(100) NULL,
+[RG] varchar(20) NULL,
+[Texto Sugestão] varchar(255) NULL,
+[Tipo] int NULL,
+[Tipo Midia] varchar(100) NULL,
+[Tipo Moradia] varchar(100) NULL,
+[Validade Cartão] varchar(100) NULL,
+[Visitas] varchar(100) NULL,
+[www] varchar(100) NULL,
+[Última Visita] datetime NULL,
+[ChaveCFe] varchar(255) NULL,
+[CodigoExterno] int NULL,
+[CodigoIntegracao] int NULL,
+[GuidVenda] varchar(50) NULL,
+[PagoOnline] decimal(18,4) NULL,
+[SubtotalCupom] decimal(18,4) NULL,
+[acrescimoFracionado] decimal(18,4) NULL,
+[Codigo_Regiao] int NULL,
+[Contato_Comercial] varchar(100) NULL,
+[CpfNoCupomFiscalFidelidade] bit NULL DEFAULT 0,
+[DDD_Celular] varchar(20) NULL,
+[DDD_Comercial] varchar(100) NULL,
+[DDD_FAX] varchar(20) NULL,
+[Email_Alternativo] varchar(255) NULL,
+[FidelidadeWeb] bit NULL DEFAULT 0,
+[NomeTimeFutebol] varchar(100) NULL,
+[Nome_Regiao] varchar(100) NULL,
+[SolicitarCPFNota] bit NULL DEFAULT 0,
+[Telefone_Celular] varchar(20) NULL,
+[Telefone_Comercial] varchar(20) NULL,
+[Tipo_Pessoa] int NULL,
+[CONTROLE] int IDENTITY(1,1) NOT NULL,
+CONSTRAINT [PK_Conta Corrente Assinada] PRIMARY KEY ([CONTROLE])
+)
+GO
+CREATE TABLE [Conta Corrente Assinada Local] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [Contadores] (
+[CRC] varchar(100) NULL,
+[NomeContador] varchar(100) NULL,
+[Bairro] varchar(100) NULL,
+[CEP] varchar(10) NULL,
+[CNPJ] varchar(20) NULL,
+[COD_CONTADOR] int NULL,
+[CPF] varchar(20) NULL,
+[Cidade] varchar(100) NULL,
+[Complemento] varchar(255) NULL,
+[DDD] varchar(100) NULL,
+[Data Atualização] datetime NULL,
+[Email] varchar(255) NULL,
+[Endereco] varchar(255) NULL,
+[Estado] varchar(50) NULL,
+[Fax] varchar(20) NULL,
+[Numero] int NULL,
+[Operador] varchar(100) NULL,
+[Telefone] varchar(20) NULL
+)
+GO
+CREATE TABLE [Contas a Pagar] (
+[N Controle] datetime NULL,
+[GUID] varchar(50) NULL,
+[Loja] int NULL,
+[Histórico1] varchar(255) NULL,
+[N Controle Recebimento] int NULL,
+[Deletado] decimal(18,4) NULL,
+[Pagamento] decimal(18,4) NULL,
+[Data Vencimento] datetime NULL,
+[C] varchar(100) NULL,
+[Valor] decimal(18,4) NULL,
+[Compra] decimal(18,4) NULL,
+[Nº Pedido] int NULL,
+[Plano de Contas] varchar(100) NULL,
+[Plano de Contas2] varchar(100) NULL,
+[Código Loja] int NULL,
+[Marcar] bit NULL DEFAULT 0,
+[Banco] varchar(100) NULL,
+[Credor] varchar(100) NULL,
+[Código Barras] float NULL,
+[Data Emissão] datetime NULL,
+[N Documento] varchar(100) NULL,
+[Base Calculo ICMS] decimal(18,4) NULL,
+[CFOP] varchar(100) NULL,
+[CNPJ] varchar(20) NULL,
+[Cheque] varchar(100) NULL,
+[Conta] varchar(100) NULL,
+[Código Conta] int NULL,
+[Data Atualização] datetime NULL,
+[Data Pagamento] datetime NULL,
+[Data Registro] datetime NULL,
+[Emissão Pagamento] datetime NULL,
+[Frete] decimal(18,4) NULL,
+[IE] varchar(20) NULL,
+[Investimento] varchar(100) NULL,
+[Isenta ou nao-Tributada] bit NULL DEFAULT 0,
+[Modalidade Frete] varchar(100) NULL,
+[Modelo NF] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Outras] varchar(100) NULL,
+[Serie NF] varchar(100) NULL,
+[Subserie NF] varchar(100) NULL,
+[UF] varchar(2) NULL,
+[Valor ICMS] decimal(18,4) NULL,
+[Valor Pagamento] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Contas Canceladas] (
+[Código Cliente] int NULL,
+[Loja Cliente] varchar(100) NULL,
+[Data Caixa] datetime NULL,
+[Data/Hora Cancelamento] datetime NULL,
+[Loja] int NULL
+)
+GO
+CREATE TABLE [Contas Canceladas Local] (
+[Data Caixa] datetime NULL
+)
+GO
+CREATE TABLE [Contas Fechadas] (
+[Nº Cupom] int NULL,
+[ValorDescontoCombo] decimal(18,4) NULL,
+[Mesa] int NULL,
+[Nº Pessoas] int NULL,
+[Data/Hora Fechamento] datetime NULL,
+[Nº Cupom Central] int NULL,
+[Sem Serviço] decimal(18,4) NULL,
+[Código Cliente] int NULL,
+[Ordem Nota Fiscal] int NULL,
+[COO] int NULL,
+[Valor Desconto] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Contas Financeiras] (
+[Nome Conta] nvarchar(100) NULL,
+[Operador] nvarchar(100) NULL,
+[Data Atualização] datetime NULL,
+[Tecla] nvarchar(1) NULL,
+[Código Conta] int NOT NULL,
+[Loja] int NULL,
+[Limite] money NULL,
+[Nome Agencia] nvarchar(100) NULL,
+[Agencia] nvarchar(10) NULL,
+[Conta Corrente] nvarchar(10) NULL,
+[Conta Caixa] bit NULL DEFAULT 0,
+[Marcar] bit NULL DEFAULT 0,
+[DigitoVerificadorAgencia] varchar(100) NULL,
+[NomeFavorecido] varchar(100) NULL,
+[CpfCnpj] varchar(20) NULL,
+[DebitoAutomatico] decimal(18,4) NULL,
+[Codigobanco] int NULL,
+[CodigoConvenio] int NULL,
+[Descricao] varchar(255) NULL,
+[DigitoConvenio] varchar(100) NULL,
+[DigitoVerificadorContaCorrente] varchar(100) NULL,
+[Código Loja] int NULL
+)
+GO
+CREATE TABLE [Contas Reimpressas] (
+[Data Caixa] datetime NULL,
+[Data/Hora Reimpressão] datetime NULL,
+[Código Loja] int NULL,
+[Marcar] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [Contas Reimpressas Local] (
+[Data Caixa] datetime NULL
+)
+GO
+CREATE TABLE [Contra Vales Emitidos] (
+[Data/Hora] datetime NULL,
+[Operador] varchar(100) NULL,
+[Valor] decimal(18,4) NULL,
+[Período] varchar(100) NULL,
+[Data Caixa] datetime NULL,
+[Loja] int NULL,
+[Nº Cupom] int NULL,
+[Nº Caixa] int NULL,
+[Contra Vales Emitidos Local] varchar(100) NULL,
+[C] varchar(100) NULL
+)
+GO
+CREATE TABLE [Contra Vales Emitidos Local] (
+[Data Caixa] datetime NULL
+)
+GO
+CREATE TABLE [Controle Acesso] (
+[Data/Hora] datetime NULL,
+[Código Funcionário] int NULL,
+[Loja] int NULL,
+[PED] bit NULL DEFAULT 0,
+[PDV] bit NULL DEFAULT 0,
+[Retaguarda] bit NULL DEFAULT 0,
+[NFe] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [Controle Tablita] (
+[Atendente] decimal(18,4) NULL,
+[Codigo] float NULL
+)
+GO
+CREATE TABLE [ControleRemessaDebitoAutomatico] (
+[Conciliado] decimal(18,4) NULL,
+[NumeroSequencialArquivoRetorno] int NULL,
+[DataConciliacao] datetime NULL,
+[NumeroDocumento] int NULL,
+[Cancelamento] decimal(18,4) NULL,
+[NumeroSequencialArquivo] int NULL,
+[CodigoConvenio] int NULL,
+[DigitoConvenio] varchar(100) NULL,
+[RemessaGerada] decimal(18,4) NULL,
+[DataGeracao] datetime NULL,
+[Operador] varchar(100) NULL
+)
+GO
+CREATE TABLE [Corporation Status] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [Cotação de Preços] (
+[Controle] bigint NOT NULL IDENTITY(1,1),
+[Código Cotação] bigint NULL,
+[Data Cotação] datetime NULL,
+[Código Produto] float NULL,
+[Nome Produto] nvarchar(100) NULL,
+[Código Fornecedor1] int NULL,
+[Código Fornecedor2] int NULL,
+[Código Fornecedor3] int NULL,
+[Código Fornecedor4] int NULL,
+[Preço Fornecedor1] money NULL,
+[Preço Fornecedor2] money NULL,
+[Preço Fornecedor3] money NULL,
+[Preço Fornecedor4] money NULL,
+[Grupo] nvarchar(100) NULL,
+[Subgrupo] nvarchar(100) NULL,
+[Vencedor] int NULL,
+[Condição Pagamento] nvarchar(100) NULL,
+[Prazo Entrega] datetime NULL,
+[Sugestão] float NULL,
+[Encerrado] bit NULL,
+[Responsável] nvarchar(100) NULL,
+[Preço Compra] money NULL,
+[Unidade Compra] nvarchar(50) NULL,
+[qtde_produto] decimal(18,4) NULL,
+CONSTRAINT [PK_Cotação de Preços] PRIMARY KEY ([Controle])
+)
+GO
+CREATE TABLE [Cotação Lojas] (
+[Sugestão Loja] int NULL,
+[Código Cotação] int NULL,
+[Código Produto] float NULL,
+[Código Loja] int NULL,
+[Código] int NULL,
+[Loja] int NULL
+)
+GO
+CREATE TABLE [CST] (
+[Código CST] int NULL,
+[Nome CST] varchar(100) NULL,
+[CSOSN_Entrada] decimal(18,4) NULL,
+[Data Atualização] datetime NULL,
+[Operador] varchar(100) NULL
+)
+GO
+CREATE TABLE [CST COFINS] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [CST COFINS ENTRADA] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [CST PIS] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [CST PIS ENTRADA] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [DAV_EMITIDOS] (
+[id_dav] int NULL,
+[ID_REFERENCIA] int NULL,
+[NM_ADQUIRENTE] varchar(100) NULL,
+[Nome Cliente] varchar(100) NULL,
+[Clientes] varchar(100) NULL,
+[c] varchar(100) NULL
+)
+GO
+CREATE TABLE [Descontos] (
+[Data Operação] datetime NULL,
+[Valor Desconto] decimal(18,4) NULL,
+[Nº Cupom] int NULL,
+[Operador] varchar(100) NULL,
+[Valor Total] decimal(18,4) NULL,
+[Número Pessoas] int NULL,
+[Período] varchar(100) NULL,
+[Mesa] int NULL,
+[Loja] int NULL,
+[Data Caixa] datetime NULL,
+[Nº Caixa] int NULL,
+[Motivo] varchar(255) NULL,
+[Setor] varchar(100) NULL,
+[Descontos Local] decimal(18,4) NULL,
+[D] varchar(100) NULL,
+[Código Validador] int NULL,
+[Cortesia] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Descontos Local] (
+[Data Caixa] datetime NULL
+)
+GO
+CREATE TABLE [Descontos Subgrupos] (
+[Subgrupo] varchar(100) NULL
+)
+GO
+CREATE TABLE [Descontos Tipos] (
+[Código Validador] int NULL,
+[Código Desconto] decimal(18,4) NULL,
+[Todos Subgrupos] decimal(18,4) NULL,
+[Nome Desconto] varchar(100) NULL,
+[Reais] varchar(100) NULL,
+[Valor Desconto] decimal(18,4) NULL,
+[Operador] varchar(100) NULL
+)
+GO
+CREATE TABLE [Desperdicio] (
+[OBJECTID] int NULL,
+[CodigoProduto] int NULL,
+[Quantidade] decimal(18,4) NULL,
+[Motivo] varchar(255) NULL,
+[Operador] varchar(100) NULL,
+[CodigoLoja] int NULL,
+[STATUS] int NULL,
+[DataAtualizacao] datetime NULL
+)
+GO
+CREATE TABLE [Diferenças de Caixa] (
+[Loja] int NULL,
+[Data Caixa] datetime NULL,
+[Período] varchar(100) NULL,
+[Nº Caixa] int NULL,
+[Operador] varchar(100) NULL,
+[Nº Fechamento] int NULL,
+[Tipo Pagamento] int NULL,
+[Diferença] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Divide Cupom] (
+[Mesa] int NULL,
+[GuidVenda] varchar(50) NULL,
+[Valor] decimal(18,4) NULL,
+[Desconto] decimal(18,4) NULL,
+[Contador] int IDENTITY(1,1) NOT NULL,
+[Encerrado] bit NULL DEFAULT 0,
+[Cartão] decimal(18,4) NULL,
+[COO] int NULL,
+[NsuTef] varchar(100) NULL,
+[Código Pagamento] int NULL,
+[Tipo Cartão] int NULL,
+[Tipo Pagamento] int NULL,
+CONSTRAINT [PK_Divide Cupom] PRIMARY KEY ([Contador])
+)
+GO
+CREATE TABLE [Divide Cupom CPF CNPJ] (
+[Mesa] int NULL,
+[Inteiro] varchar(100) NULL
+)
+GO
+CREATE TABLE [ECF Aliquotas] (
+[VALOR] decimal(18,4) NULL,
+[TIPO] int NULL
+)
+GO
+CREATE TABLE [ECF Item Log] (
+[Quantidade] decimal(18,4) NULL,
+[Valor Liquido] decimal(18,4) NULL,
+[Data Movimento] datetime NULL,
+[Nº Loja] int NULL,
+[COO] int NULL,
+[Tributo] varchar(100) NULL,
+[Aliquota] decimal(18,4) NULL,
+[PED] decimal(18,4) NULL,
+[CFOP] varchar(50) NULL,
+[Nº Serie ECF] varchar(100) NULL,
+[Código Item] float NULL,
+[Valor Unitario] decimal(18,4) NULL,
+[Cancelado] varchar(100) NULL,
+[Data] datetime NULL,
+[Movimento] varchar(100) NULL,
+[Nº] varchar(100) NULL,
+[Serie] varchar(50) NULL,
+[ECF] varchar(100) NULL,
+[Numero Item] int NULL,
+[Cupom Fiscal] decimal(18,4) NULL,
+[CNFM] decimal(18,4) NULL,
+[CCF] int NULL,
+[NFCE] varchar(100) NULL,
+[PIS_TIPO_CALCULO] decimal(18,4) NULL,
+[COFINS_TIPO_CALCULO] decimal(18,4) NULL,
+[Nº ECF] int NULL,
+[Nº Caixa] int NULL,
+[INICIANDO] varchar(100) NULL,
+[TRANSAÇÃO] varchar(100) NULL,
+[INCLUINDO] varchar(100) NULL,
+[O] varchar(100) NULL,
+[VALOR] decimal(18,4) NULL,
+[DO] varchar(100) NULL,
+[ACRESCIMO] decimal(18,4) NULL,
+[ITEM] int NULL,
+[DESCONTO] decimal(18,4) NULL,
+[CST] varchar(100) NULL,
+[Nome Item] varchar(100) NULL,
+[Unidade] varchar(100) NULL,
+[TIPO_EMISSAO] datetime NULL,
+[MovimentaEstoque] decimal(18,4) NULL,
+[GuidNfe] varchar(50) NULL
+)
+GO
+CREATE TABLE [ECF Item Log Local] (
+[Quantidade] decimal(18,4) NULL,
+[Valor Liquido] decimal(18,4) NULL,
+[Data Movimento] datetime NULL,
+[Nº Loja] int NULL,
+[COO] int NULL,
+[Tributo] varchar(100) NULL,
+[Aliquota] decimal(18,4) NULL,
+[PED] decimal(18,4) NULL,
+[CFOP] varchar(50) NULL,
+[Nº Serie ECF] varchar(100) NULL,
+[Código Item] float NULL,
+[Valor Unitario] decimal(18,4) NULL,
+[Cancelado] varchar(100) NULL,
+[Data] datetime NULL,
+[Movimento] varchar(100) NULL,
+[Nº] varchar(100) NULL,
+[Serie] varchar(50) NULL,
+[ECF] varchar(100) NULL,
+[Numero Item] int NULL,
+[Cupom Fiscal] decimal(18,4) NULL,
+[CNFM] decimal(18,4) NULL,
+[CCF] int NULL,
+[Nº ECF] int NULL,
+[Nº Caixa] int NULL,
+[INICIANDO] varchar(100) NULL,
+[TRANSAÇÃO] varchar(100) NULL,
+[INCLUINDO] varchar(100) NULL,
+[O] varchar(100) NULL,
+[VALOR] decimal(18,4) NULL,
+[DO] varchar(100) NULL,
+[ACRESCIMO] decimal(18,4) NULL,
+[ITEM] int NULL,
+[DESCONTO] decimal(18,4) NULL,
+[DESFAZENDO] varchar(100) NULL,
+[QUE] varchar(100) NULL,
+[FOI] varchar(100) NULL,
+[REALIZADO] varchar(100) NULL,
+[ANTERIORMENTE] varchar(100) NULL,
+[CURSOR_OBJECTS] varchar(100) NULL,
+[CST] varchar(100) NULL,
+[Nome Item] varchar(100) NULL,
+[Unidade] varchar(100) NULL,
+[TIPO_EMISSAO] datetime NULL,
+[MovimentaEstoque] decimal(18,4) NULL,
+[GuidNfe] varchar(50) NULL
+)
+GO
+CREATE TABLE [ECF Log] (
+[CCF] int NULL,
+[NFCe] decimal(18,4) NULL,
+[Num_Serie_NF] decimal(18,4) NULL,
+[Nº Loja] int NULL,
+[coo] int NULL,
+[num_cupom] varchar(100) NULL,
+[nº caixa] varchar(100) NULL,
+[cupom fiscal] decimal(18,4) NULL,
+[nf-e] decimal(18,4) NULL,
+[cnfm] decimal(18,4) NULL,
+[DATA MOVIMENTO] datetime NULL,
+[Nº Serie ECF] varchar(100) NULL,
+[Cancelado] varchar(100) NULL,
+[Emitido] decimal(18,4) NULL,
+[Nº ECF] int NULL,
+[Suprimento] decimal(18,4) NULL,
+[Acrescimo Subtotal] decimal(18,4) NULL,
+[ALTERANDO] varchar(100) NULL,
+[O] varchar(100) NULL,
+[Nº] varchar(100) NULL,
+[SERIE] varchar(50) NULL,
+[DO] varchar(100) NULL,
+[ECF] varchar(100) NULL,
+[ITEM] int NULL,
+[PARA] varchar(100) NULL,
+[NÃO] varchar(100) NULL,
+[CONSTAR] varchar(100) NULL,
+[NO] varchar(100) NULL,
+[SPED] varchar(100) NULL,
+[ESTE] varchar(100) NULL,
+[INICIANDO] varchar(100) NULL,
+[TRANSAÇÃO] varchar(100) NULL,
+[SUBTOTAL DOCUMENTO] decimal(18,4) NULL,
+[DESCONTO SUBTOTAL] decimal(18,4) NULL,
+[CPF/CNPJ] varchar(20) NULL,
+[PED] decimal(18,4) NULL,
+[Total Documento] decimal(18,4) NULL,
+[chave_nfe] varchar(255) NULL,
+[GuidNfe] varchar(50) NULL,
+[Frete] decimal(18,4) NULL,
+[Seguro] varchar(100) NULL,
+[TipoNota] int NULL,
+[Numero Item] int NULL,
+[Nome Item] varchar(100) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Unidade] varchar(100) NULL,
+[Valor Unitario] decimal(18,4) NULL,
+[Desconto] decimal(18,4) NULL,
+[Acrescimo] decimal(18,4) NULL,
+[Valor Liquido] decimal(18,4) NULL,
+[Tributo] decimal(18,4) NULL,
+[Quantidade Cancelada] decimal(18,4) NULL,
+[Valor Cancelado] decimal(18,4) NULL,
+[Cancelamento Acrescimo] decimal(18,4) NULL,
+[Decimal Quantidade] decimal(18,4) NULL,
+[Decimal Valor] decimal(18,4) NULL,
+[Data Hora Venda] datetime NULL,
+[CFOP] varchar(50) NULL,
+[CST] varchar(100) NULL,
+[ValorPIS] decimal(18,4) NULL,
+[BaseCalculoPIS] decimal(18,4) NULL,
+[CST PIS] decimal(18,4) NULL,
+[PIS TIPO CALCULO] decimal(18,4) NULL,
+[PIS VALOR] decimal(18,4) NULL,
+[PIS PERCENTUAL] decimal(18,4) NULL,
+[TIPO ITEM] int NULL,
+[CST COFINS] decimal(18,4) NULL,
+[COFINS TIPO CALCULO] decimal(18,4) NULL,
+[COFINS VALOR] decimal(18,4) NULL,
+[COFINS PERCENTUAL] decimal(18,4) NULL,
+[TIPO EMISSAO] datetime NULL,
+[CSOSN] varchar(100) NULL,
+[BC_ICMSST_Entrada] decimal(18,4) NULL,
+[Valor_ICMSST_Entrada] decimal(18,4) NULL,
+[Cod_Fornecedor_ST] int NULL,
+[NF_Fornec_ST] varchar(100) NULL,
+[Serie_NF_ST] varchar(100) NULL,
+[Gravar em Moviment] varchar(100) NULL,
+[Aliquota] decimal(18,4) NULL,
+[BaseCalculoICMS] decimal(18,4) NULL,
+[BaseCalculoFinalICMS] decimal(18,4) NULL,
+[ValorICMS] decimal(18,4) NULL,
+[PER REDUCAO BC ICMS] decimal(18,4) NULL,
+[AliquotaCredito] decimal(18,4) NULL,
+[CreditoICMS] decimal(18,4) NULL,
+[BaseCalcCOFINS] decimal(18,4) NULL,
+[ValorCOFINS] decimal(18,4) NULL,
+[MovimentaEstoque] decimal(18,4) NULL,
+[GuidVenda] varchar(50) NULL
+)
+GO
+CREATE TABLE [ECF Log Local] (
+[CCF] int NULL,
+[NFCe] decimal(18,4) NULL,
+[Num_Serie_NF] decimal(18,4) NULL,
+[Nº Loja] int NULL,
+[coo] int NULL,
+[num_cupom] varchar(100) NULL,
+[nº caixa] varchar(100) NULL,
+[cupom fiscal] decimal(18,4) NULL,
+[nf-e] decimal(18,4) NULL,
+[cnfm] decimal(18,4) NULL,
+[DATA MOVIMENTO] datetime NULL,
+[Nº Serie ECF] varchar(100) NULL,
+[Cancelado] varchar(100) NULL,
+[chave_nfe] varchar(255) NULL,
+[Emitido] decimal(18,4) NULL,
+[Nº ECF] int NULL,
+[Suprimento] decimal(18,4) NULL,
+[Acrescimo Subtotal] decimal(18,4) NULL,
+[ALTERANDO] varchar(100) NULL,
+[O] varchar(100) NULL,
+[Nº] varchar(100) NULL,
+[SERIE] varchar(50) NULL,
+[DO] varchar(100) NULL,
+[ECF] varchar(100) NULL,
+[ITEM] int NULL,
+[PARA] varchar(100) NULL,
+[NÃO] varchar(100) NULL,
+[CONSTAR] varchar(100) NULL,
+[NO] varchar(100) NULL,
+[SPED] varchar(100) NULL,
+[ESTE] varchar(100) NULL,
+[INICIANDO] varchar(100) NULL,
+[TRANSAÇÃO] varchar(100) NULL,
+[SUBTOTAL DOCUMENTO] decimal(18,4) NULL,
+[DESCONTO SUBTOTAL] decimal(18,4) NULL,
+[Data/Hora Emissao] datetime NULL,
+[CPF/CNPJ] varchar(20) NULL,
+[PED] decimal(18,4) NULL,
+[statusnfce] int NULL,
+[GuidNFe] varchar(50) NULL,
+[GuidVenda] varchar(50) NULL,
+[Total Documento] decimal(18,4) NULL,
+[TipoNota] int NULL,
+[chaveCFe] varchar(255) NULL,
+[BCICMS] decimal(18,4) NULL,
+[Frete] decimal(18,4) NULL,
+[Cod_Inf_Compl] int NULL,
+[Desc_Obs_Vinculada] varchar(100) NULL,
+[codigo_cliente] int NULL,
+[codigo_fornecedor] int NULL,
+[loja_cliente] varchar(100) NULL,
+[Nat_OP] varchar(100) NULL,
+[CancelamentoAcrescimo] decimal(18,4) NULL,
+[CDC] varchar(100) NULL,
+[DataCaixa] datetime NULL,
+[flgRateioRealizado] varchar(100) NULL,
+[GNF] int NULL,
+[GravaremMoviment] varchar(100) NULL,
+[GRG] varchar(20) NULL,
+[Justificativa_Cancelamento] varchar(100) NULL,
+[NFechamento] varchar(100) NULL,
+[NomeAdquirente] varchar(100) NULL,
+[nomeSetorVenda] varchar(100) NULL,
+[OrdemAplicacaoDesconto_Acrescimo] decimal(18,4) NULL,
+[Período] varchar(100) NULL,
+[Protocolo_NFe] varchar(100) NULL,
+[Seguro] varchar(100) NULL,
+[Sangria] decimal(18,4) NULL,
+[SimboloReferente] varchar(100) NULL,
+[TaxaServico] decimal(18,4) NULL,
+[Tipo_Emissao] datetime NULL,
+[TipoAcrescimo] int NULL,
+[TipoDesconto] int NULL,
+[ValorCOFINS] decimal(18,4) NULL,
+[ValorICMS] decimal(18,4) NULL,
+[ValorPIS] decimal(18,4) NULL,
+[Tipo_Destinatario] int NULL,
+[Loja_Destinatario] varchar(100) NULL,
+[Dinheiro] decimal(18,4) NULL,
+[Cheque] decimal(18,4) NULL,
+[Cartao] decimal(18,4) NULL,
+[Ticket] decimal(18,4) NULL,
+[ContraVale] varchar(100) NULL,
+[Assinada] varchar(100) NULL,
+[Cortesia] varchar(100) NULL
+)
+GO
+CREATE TABLE [ECFs] (
+[FLVALIDAPAFECF] varchar(100) NULL,
+[SERIE ECF] varchar(100) NULL,
+[DATA/HORA INSTALACAO SB] datetime NULL,
+[MFAdicional] varchar(100) NULL,
+[Cnpj] varchar(20) NULL,
+[IE] varchar(20) NULL,
+[NumeroOrdemUsuario] int NULL,
+[Data/Hora Estoque] datetime NULL,
+[Nº Caixa] int NULL,
+[Numero ECF] int NULL,
+[modelo ecf] varchar(100) NULL,
+[marca ecf] varchar(100) NULL,
+[tipo ecf] int NULL,
+[versao do sb] int NULL,
+[l] varchar(100) NULL,
+[Simbolo Referente] varchar(100) NULL
+)
+GO
+CREATE TABLE [ECFs em Uso] (
+[Data Movimento ECF] datetime NULL,
+[Nome Caixa] varchar(100) NULL
+)
+GO
+CREATE TABLE [Entrega Pagamento] (
+[Nº Pedido] int NULL,
+[Ordenador] varchar(100) NULL,
+[Forma de Pagamento] varchar(100) NULL,
+[Codigo] int NULL,
+[Valor] decimal(18,4) NULL,
+[COOSinal] varchar(100) NULL,
+[Caixa Local] varchar(100) NULL,
+[c] varchar(100) NULL,
+[SinalCaixaFechado] decimal(18,4) NULL,
+[Nome Cartão] varchar(100) NULL,
+[Nome Ticket] varchar(100) NULL,
+[Numero de Pedidos Entregue no Tempo Padrão] int NULL,
+[Tempo Adicional para Pedidos] int NULL,
+[Tempo Entrega Padrão] int NULL,
+[PagamentoTef] varchar(100) NULL,
+[Horario Previsto] varchar(20) NULL,
+[Informacao] varchar(100) NULL,
+[Total] decimal(18,4) NULL,
+[Valor Desconto] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Entrega Ultimo Pedido] (
+[Código Cliente] int NULL,
+[Loja Cliente] varchar(100) NULL
+)
+GO
+CREATE TABLE [errosefaznfce] (
+[codigo] float NULL,
+[AtivaGuilhotinaFechamentoCupom] bit NULL DEFAULT 0,
+[ImprimeCupomAdicionalFechamento] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [ErroSefazSAT] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [Espera] (
+[Nº Controle] int NULL,
+[Número Pessoas] int NULL,
+[Data Operação] datetime NULL,
+[Reserva] varchar(100) NULL,
+[Data Fim] datetime NULL,
+[Encerrado] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [EstadosCv0909] (
+[UF] varchar(2) NULL,
+[ConvenioAtivo] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [Estoque] (
+[Subgrupo] varchar(100) NULL,
+[Loja] int NOT NULL,
+[Não exibir no cardápio] bit NULL DEFAULT 0,
+[Produto Composto] bit NULL DEFAULT 0,
+[Permitir Venda Fracionada] bit NULL DEFAULT 0,
+[Código Produto] float NOT NULL,
+[Nome Produto] varchar(100) NULL,
+[Grupo] varchar(100) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Preço Venda] decimal(18,4) NULL,
+[Unidade] varchar(100) NULL,
+[Unidade Compra] varchar(100) NULL,
+[Tecla Terminal] varchar(100) NULL,
+[Processado] decimal(18,4) NULL,
+[Tributo] varchar(100) NULL,
+[Imposto] decimal(18,4) NULL,
+[Código Referência] varchar(100) NULL,
+[Código Fornecedor] int NULL,
+[IAT] varchar(100) NULL,
+[IPPT] varchar(100) NULL,
+[FLVALIDAPAFECF] varchar(100) NULL,
+[Dividido por] decimal(18,4) NULL,
+[COD_NCM] int NULL,
+[PIS_valor] decimal(18,4) NULL,
+[PIS] decimal(18,4) NULL,
+[PIS_Tipo_Calculo] varchar(100) NULL,
+[TIPO_ITEM] varchar(100) NULL,
+[COFINS_TIPO_CALCULO] varchar(100) NULL,
+[COFINS_VALOR] decimal(18,4) NULL,
+[COFINS] decimal(18,4) NULL,
+[PER_REDUCAO_BC_ICMS] decimal(18,4) NULL,
+[CFOP_Venda] varchar(100) NULL,
+[CST_CSOSN_Venda] decimal(18,4) NULL,
+[CST_PIS] varchar(100) NULL,
+[CST_COFINS] varchar(100) NULL,
+[Movimentação] varchar(100) NULL,
+[m] varchar(100) NULL,
+[Integracao Digitot] decimal(18,4) NULL,
+[CodServicoAbrasf] decimal(18,4) NULL,
+[IndicadorExigibilidadeISS] varchar(100) NULL,
+[IndicadorIncentivoFiscal] bit NULL DEFAULT 0,
+[Pesável] bit NULL DEFAULT 0,
+[Contabilizar_Ticket_medio] decimal(18,4) NULL,
+[Auditoria] bit NULL DEFAULT 0,
+[Produto Happy Hour] decimal(18,4) NULL,
+[Abate Produto Happy Hour] decimal(18,4) NULL,
+[Codigo Happy Hour] int NULL,
+[Código] int NULL,
+[Produto] varchar(100) NULL,
+[Pontos] decimal(18,4) NULL,
+[Créditos] decimal(18,4) NULL,
+[Quantidade Estoque] decimal(18,4) NULL,
+[BC_ICMSST_Entrada] decimal(18,4) NULL,
+[Valor_ICMSST_Entrada] decimal(18,4) NULL,
+[Cod_Fornecedor_ST] int NULL,
+[NF_Fornec_ST] decimal(18,4) NULL,
+[Serie_NF_ST] varchar(100) NULL,
+[CST] varchar(100) NULL,
+[Pontos Para Troca] decimal(18,4) NULL,
+[det] varchar(100) NULL,
+[Ordem Touch] int NULL,
+[Mais Vendidos] bit NULL DEFAULT 0,
+[Ordem Mais Vendidos] int NULL,
+[Novo Preço] decimal(18,4) NULL,
+[Atualizacao Preço] datetime NULL,
+[Atualização não Exibir no Cardápio] decimal(18,4) NULL,
+[Data Atualização não Exibir no Cardápio] datetime NULL,
+[Margem Lucro] decimal(18,4) NULL,
+[Tempo Adicional Entrega] int NULL,
+[Periodicidade Inventario] varchar(100) NULL,
+[Texto Botão Touch] varchar(255) NULL,
+[Fornecedor] varchar(100) NULL,
+[Quantidade Mínima] decimal(18,4) NULL,
+[Fornecedor 1] varchar(100) NULL,
+[Fornecedor 2] varchar(100) NULL,
+[Fornecedor 3] varchar(100) NULL,
+[Fornecedor 4] varchar(100) NULL,
+[Valor Compra] decimal(18,4) NULL,
+[Prazo Entrega] varchar(100) NULL,
+[Condição Pagamento] varchar(100) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Transferência] varchar(100) NULL,
+[Botao Touch Cor 1] varchar(100) NULL,
+[Botao Touch Cor 2] varchar(100) NULL,
+[Botao Touch Cor 3] varchar(100) NULL,
+[Desconto Automatico] decimal(18,4) NULL,
+[Composições] varchar(100) NULL,
+[C] varchar(100) NULL,
+[setor] varchar(100) NULL,
+[CFOP] varchar(100) NULL,
+[Redução ICMS] decimal(18,4) NULL,
+[IPI] decimal(18,4) NULL,
+[Tributo Compra] varchar(100) NULL,
+[Plano de Contas] varchar(100) NULL,
+[Plano de Contas2] varchar(100) NULL,
+[Saída] decimal(18,4) NULL,
+[Data Atualização] datetime NULL,
+[Operador] varchar(100) NULL,
+[Local Impressão] varchar(100) NULL,
+[Cobrar Serviço] bit NULL DEFAULT 0,
+[Cobrar Consumação] bit NULL DEFAULT 0,
+[Validade1] varchar(100) NULL,
+[Validade2] varchar(100) NULL,
+[Receita] varchar(100) NULL,
+[Quantidade Venda] decimal(18,4) NULL,
+[Local] varchar(100) NULL,
+[Impressão] varchar(100) NULL,
+[Encomendado] decimal(18,4) NULL,
+[Promo Preço] decimal(18,4) NULL,
+[Promo Habilitado] decimal(18,4) NULL,
+[Promo Data Inicio] datetime NULL,
+[Promo Data Fim] datetime NULL,
+[Promo Hora Inicio] varchar(100) NULL,
+[Promo Hora Fim] varchar(100) NULL,
+[Promo Percentual] decimal(18,4) NULL,
+[Exige Observação] decimal(18,4) NULL,
+[Integracao Chopp Control] decimal(18,4) NULL,
+[Inventario no Fechamento] decimal(18,4) NULL,
+[Menor de Idade] decimal(18,4) NULL,
+[Imprimir Monitor] bit NULL DEFAULT 0,
+[Nao Vendavel] bit NULL DEFAULT 0,
+[Promo Domingo] decimal(18,4) NULL,
+[Promo Segunda] decimal(18,4) NULL,
+[Promo Terça] decimal(18,4) NULL,
+[Promo Quarta] decimal(18,4) NULL,
+[Promo Quinta] decimal(18,4) NULL,
+[Promo Sexta] decimal(18,4) NULL,
+[Promo Sabado] decimal(18,4) NULL,
+[Vender Apenas em Promo] decimal(18,4) NULL,
+[Exibe Adicional] decimal(18,4) NULL,
+[Exibe Adicional em Cascata] decimal(18,4) NULL,
+[Um Adicional] decimal(18,4) NULL,
+[Nao Vender Adicional] bit NULL DEFAULT 0,
+[Quantidade Maxima Adicionais] decimal(18,4) NULL,
+[Bloquear Preço] decimal(18,4) NULL,
+[Estoque OnLine] bit NULL DEFAULT 0,
+[PERMITE_NUMIDENTIFICACAO] bit NULL DEFAULT 0,
+[ExibirComoAdicional] bit NULL DEFAULT 0,
+[Quantidade Minima Adicionais] decimal(18,4) NULL,
+[CSOSN_Entrada] bit NULL DEFAULT 0,
+[Data Última Compra] datetime NULL,
+[CSOSN] bit NULL DEFAULT 0,
+[Composição] varchar(100) NULL,
+[PIS_Valor_Entrada] decimal(18,4) NULL,
+[PIS_Per_Entrada] decimal(18,4) NULL,
+[PIS_Tipo_Calculo_Entrada] varchar(100) NULL,
+[CST_PIS_Entrada] varchar(100) NULL,
+[COFINS_Valor_Entrada] decimal(18,4) NULL,
+[COFINS_Per_Entrada] decimal(18,4) NULL,
+[COFINS_Tipo_Calculo_Entrada] varchar(100) NULL,
+[CST_COFINS_Entrada] varchar(100) NULL,
+[ProdutoHappyHour] varchar(100) NULL,
+[TIPO] int NULL,
+[VALOR] decimal(18,4) NULL,
+[DATA_TYPE] datetime NULL,
+[Código Loja] int NULL,
+[Marcar] bit NULL DEFAULT 0,
+[mesa original] varchar(100) NULL,
+[Data Caixa] datetime NULL,
+[Nº Terminal] int NULL,
+[Código Composição] int NULL,
+[ID_IDENT] int NULL,
+[CodigoProduto] int NULL,
+[N Controle] varchar(100) NULL,
+[Nº Pedido] int NULL,
+[Pagamento] varchar(100) NULL,
+[Quantidade Entregue] decimal(18,4) NULL,
+[Quantidade Pedido] decimal(18,4) NULL,
+[Data Entrega] datetime NULL,
+[Preço] decimal(18,4) NULL,
+[Contador] int NULL,
+[Local Produção] varchar(100) NULL,
+[Nome Estoque] varchar(100) NULL,
+[Terminal] int NULL,
+[CodigoExportacao] int NULL,
+[CodigoNaturezaReceita] int NULL,
+[Complemento] varchar(255) NULL,
+[Descrição Produto] varchar(255) NULL,
+[ExibirComoHappyHour] bit NULL DEFAULT 0,
+[ExigibilidadeISS] varchar(100) NULL,
+[Imprimir Boqueta] varchar(100) NULL,
+[Imprimir Ticket 1 a 1] varchar(100) NULL,
+[Medidor Fluxo Digitot] varchar(100) NULL,
+[NaturezaOperacaoISSQN] varchar(100) NULL,
+[Texto Botao Pocket] varchar(255) NULL,
+[Texto Fiscal] varchar(255) NULL,
+[UtilizaCodigoBarras] bit NULL DEFAULT 0,
+[linha_wisr] varchar(100) NULL,
+[Chave] varchar(255) NULL,
+[Fonte] varchar(100) NULL,
+[PercentualTributosEstaduais] decimal(18,4) NULL,
+[PercentualTributosFederais] decimal(18,4) NULL,
+[PercentualTributosMunicipais] decimal(18,4) NULL,
+[ValorTributosEstaduais] decimal(18,4) NULL,
+[ValorTributosFederais] decimal(18,4) NULL,
+[ValorTributosMunicipais] decimal(18,4) NULL,
+[CodigoExterno] varchar(100) NULL,
+CONSTRAINT [PK_Estoque] PRIMARY KEY ([Código Produto], [Loja])
+)
+GO
+CREATE TABLE [Estoque Auxiliar] (
+[Quantidade Estoque] decimal(18,4) NULL,
+[Código Estoque] decimal(18,4) NULL,
+[Código Produto] float NULL,
+[Loja] int NULL,
+[Código] int NULL,
+[Produto] varchar(100) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Transferência] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Quantidade Transferência] decimal(18,4) NULL,
+[Valor] decimal(18,4) NULL,
+[Data Atualização] datetime NULL,
+[Nome Estoque] varchar(100) NULL,
+[Operador] varchar(100) NULL
+)
+GO
+CREATE TABLE [Estoque Cadastro] (
+[Código Estoque] decimal(18,4) NULL,
+[Nome Estoque] varchar(100) NULL,
+[Loja] int NULL,
+[Código] int NULL,
+[Estoque] decimal(18,4) NULL,
+[Código Produto] float NULL,
+[Diferença] decimal(18,4) NULL,
+[Dividido Por] varchar(100) NULL,
+[Fornecedor] varchar(100) NULL,
+[Grupo] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
+[Nome Produto] varchar(100) NULL,
+[Por Unidade Compra] varchar(100) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Preço Unitário] decimal(18,4) NULL,
+[Quantidade Atual] decimal(18,4) NULL,
+[Quantidade Contada] decimal(18,4) NULL,
+[SubGrupo] varchar(100) NULL,
+[Unidade] varchar(100) NULL,
+[Valor] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [EstoqueCOFINS] (
+[DataExclusao] datetime NULL,
+[OperadorExclusao] varchar(100) NULL,
+[LOJA] int NULL
+)
+GO
+CREATE TABLE [EstoqueFornecedores] (
+[CodigoLoja_FK] int NULL,
+[CodigoFornecedor_FK] int NULL,
+[CodigoReferencia] varchar(100) NULL,
+[CodigoProduto_FK] int NULL,
+[Não] varchar(100) NULL,
+[foi] varchar(100) NULL,
+[possível] varchar(100) NULL,
+[completar] varchar(100) NULL,
+[a] varchar(100) NULL,
+[importação] int NULL,
+[Código] int NULL,
+[do] varchar(100) NULL,
+[Fornecedor] varchar(100) NULL,
+[Estoque] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [EstoqueIPI] (
+[DataExclusao] datetime NULL,
+[OperadorExclusao] varchar(100) NULL,
+[LOJA] int NULL
+)
+GO
+CREATE TABLE [EstoquePIS] (
+[DataExclusao] datetime NULL,
+[OperadorExclusao] varchar(100) NULL,
+[LOJA] int NULL
+)
+GO
+CREATE TABLE [FaseConsumoMesa] (
+[Ordem] int NULL,
+[Código] int NULL
+)
+GO
+CREATE TABLE [Fechamento de Caixa] (
+[Data/Hora Abertura] datetime NULL,
+[Período Abertura] varchar(100) NULL,
+[Nº Caixa] int NULL,
+[Loja] int NULL,
+[Contador] int IDENTITY(1,1) NOT NULL,
+[Finalizado] bit NULL DEFAULT 0,
+[Data/Hora Fechamento] datetime NULL,
+[Operador Abertura] varchar(100) NULL,
+[Troco] decimal(18,4) NULL,
+[Valor Total] decimal(18,4) NULL,
+[Operador Fechamento] varchar(100) NULL,
+[Data Movimento] datetime NULL,
+[Importado] bit NULL DEFAULT 0,
+[Contador Inteiros] int NULL,
+[ID_FRACAO] int NULL,
+[Nome Produto] varchar(100) NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Mesa Agrupada] varchar(100) NULL,
+[ASSINADA] varchar(100) NULL,
+[CV Emitidos] varchar(100) NULL,
+[Creditos Pendura] decimal(18,4) NULL,
+[Credor] varchar(100) NULL,
+[Código Produto] float NULL,
+[Desconto EP] decimal(18,4) NULL,
+[Entrada] decimal(18,4) NULL,
+[Esperado] varchar(100) NULL,
+[Fornecedor] varchar(100) NULL,
+[Grupo] varchar(100) NULL,
+[Mesa] int NULL,
+[Motivo] varchar(255) NULL,
+[Nome Cliente] varchar(100) NULL,
+[Nome Funcionário] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Operador] varchar(100) NULL,
+[Realizado] varchar(100) NULL,
+[Recebimentos Maior] varchar(100) NULL,
+[Saida] bit NULL DEFAULT 0,
+[Subgrupo] varchar(100) NULL,
+[Tipo Pagamento] bit NULL DEFAULT 0,
+[Total] decimal(18,4) NULL,
+[Total Comissao] decimal(18,4) NULL,
+[Total Desconto] decimal(18,4) NULL,
+[Total Produto] decimal(18,4) NULL,
+[Total Repique] decimal(18,4) NULL,
+[Total Taxa Entrega] decimal(18,4) NULL,
+[TotalAcrescimoNFe] decimal(18,4) NULL,
+[TotalFreteNFe] decimal(18,4) NULL,
+[TotalSeguroNFe] decimal(18,4) NULL,
+[Valor] decimal(18,4) NULL,
+[Valor Apurado] decimal(18,4) NULL,
+[Valor Banco Dados] decimal(18,4) NULL,
+[Venda Liquida Produtos ECF] varchar(100) NULL,
+[hora] datetime NULL,
+[AcrescimoFracionado] decimal(18,4) NULL,
+[Adicional] bit NULL DEFAULT 0,
+[Cobrar Consumação] bit NULL DEFAULT 0,
+[Cobrar Serviço] bit NULL DEFAULT 0,
+[CodProdutoPai] int NULL,
+[Consumacao] varchar(100) NULL,
+[Consumação] varchar(100) NULL,
+[ConsumidoDentroConsumacao] decimal(18,4) NULL,
+[ConsumidoForaConsumacao] decimal(18,4) NULL,
+[Contador Unico] int NULL,
+[Código Adicional] int NULL,
+[GuidAdicional] varchar(50) NULL,
+[Homem] bit NULL DEFAULT 0,
+[Impresso] bit NULL DEFAULT 0,
+[Informacao] varchar(100) NULL,
+[Mesa Antes Tranferencia] varchar(100) NULL,
+[Observação] varchar(255) NULL,
+[ServicoConsumacao] decimal(18,4) NULL,
+[ServicoForaConsumacao] decimal(18,4) NULL,
+[Tablita] bit NULL DEFAULT 0,
+[Valor Consumação] decimal(18,4) NULL,
+[Valor Consumação Homem] decimal(18,4) NULL,
+[Valor Consumação Mulher] decimal(18,4) NULL,
+[Vendas] decimal(18,4) NULL,
+[descontoSocioTorcedor] decimal(18,4) NULL,
+[valor desconto] decimal(18,4) NULL,
+[Período] varchar(100) NULL,
+[Nº Pessoas] int NULL,
+[Sem Serviço] decimal(18,4) NULL,
+[Numero Sequencia] int NULL,
+[Loja Cliente] varchar(100) NULL,
+[Nº Cupom Central] int NULL,
+[Validador Desconto] decimal(18,4) NULL,
+[Operador Desconto] decimal(18,4) NULL,
+[Motivo Desconto] decimal(18,4) NULL,
+[Cliente Desconto] decimal(18,4) NULL,
+CONSTRAINT [PK_Fechamento de Caixa] PRIMARY KEY ([Contador])
+)
+GO
+CREATE TABLE [Fechamentos Recebidos] (
+[Nº Caixa] int NULL,
+[Nº Fechamento] int NULL,
+[Loja] int NULL,
+[Data Caixa] datetime NULL,
+[Nº Fechamento 2] int NULL,
+[Período] varchar(100) NULL
+)
+GO
+CREATE TABLE [FidelidadeMensagemSaldo] (
+[CodigoLoja] int NULL
+)
+GO
+CREATE TABLE [FidelidadeOferta] (
+[CodigoLoja] int NULL
+)
+GO
+CREATE TABLE [Fluxo de Caixa] (
+[receber] varchar(100) NULL,
+[Data] datetime NULL,
+[pagar] varchar(100) NULL,
+[Saldo] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Folha_Inventario] (
+[data] datetime NULL,
+[codigo_produto] int NULL,
+[loja] int NULL,
+[inventariado] decimal(18,4) NULL,
+[Código Produto] float NULL,
+[Código Loja] int NULL,
+[Marcar] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [folha_Inventario_Local] (
+[deletar] decimal(18,4) NULL,
+[saida_transferencia_loja] int NULL,
+[codigo_produto] int NULL,
+[data] datetime NULL,
+[loja] int NULL,
+[entrada_transferencia_loja] int NULL,
+[Inventariado] decimal(18,4) NULL,
+[inventario] varchar(100) NULL,
+[contador] int IDENTITY(1,1) NOT NULL,
+[venda] decimal(18,4) NULL,
+[Entrada] decimal(18,4) NULL,
+[Custo] decimal(18,4) NULL,
+[saida_almoxarifado] decimal(18,4) NULL,
+[desperdicio] decimal(18,4) NULL,
+[ajuste] varchar(100) NULL,
+[custo_medio] decimal(18,4) NULL,
+[saldo_inicial] decimal(18,4) NULL,
+CONSTRAINT [PK_folha_Inventario_Local] PRIMARY KEY ([contador])
+)
+GO
+CREATE TABLE [Formas de Pagamento] (
+[Nome Forma Pagamento] varchar(100) NULL,
+[Plano de Contas 1] varchar(100) NULL,
+[Plano de Contas 2] varchar(100) NULL,
+[Loja] int NULL,
+[Código Forma Pagamento] int NULL,
+[Operador] varchar(100) NULL
+)
+GO
+CREATE TABLE [FormasDePagamentoECF] (
+[IndiceFormaPagamento] varchar(100) NULL,
+[NumSerieECF] varchar(100) NULL,
+[FormaPagamento] varchar(100) NULL,
+[Valor] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Fornecedores] (
+[Código Fornecedor] int NULL,
+[CGC] varchar(100) NULL,
+[Nome Fornecedor] varchar(100) NULL,
+[e-mail] varchar(255) NULL,
+[Estado] varchar(50) NULL,
+[Inscrição Estadual] varchar(20) NULL,
+[IBGE Estado] decimal(18,4) NULL,
+[IBGE Cidade] varchar(100) NULL,
+[Cidade] varchar(100) NULL,
+[Bairro] varchar(100) NULL,
+[CEP] varchar(10) NULL,
+[Complemento] varchar(255) NULL,
+[Contato] varchar(100) NULL,
+[DDD] varchar(100) NULL,
+[DDI] varchar(100) NULL,
+[Fax] varchar(20) NULL,
+[Mala Direta] varchar(100) NULL,
+[Numero] int NULL,
+[Operador] varchar(100) NULL,
+[Plano de Contas] varchar(100) NULL,
+[Plano de Contas 2] varchar(100) NULL,
+[Telefone] varchar(20) NULL,
+[www] varchar(100) NULL,
+[Data Atualização] datetime NULL,
+[Endereço] varchar(255) NULL,
+[Observação] varchar(255) NULL,
+[País] varchar(100) NULL
+)
+GO
+CREATE TABLE [FTP] (
+[Tipo Acao] int NULL,
+[SQL] text NULL,
+[Data Inicio] datetime NULL,
+[Data Termino] datetime NULL
+)
+GO
+CREATE TABLE [Funcionários] (
+[Membro de Perfil] int NULL,
+[Código Funcionário] int NULL,
+[Loja] int NULL,
+[Nome Funcionário] varchar(100) NULL,
+[Tablita Atual] decimal(18,4) NULL,
+[Senha] varchar(100) NULL,
+[Comissão] varchar(100) NULL,
+[Repique] varchar(100) NULL,
+[Mão Touch Screen] varchar(100) NULL,
+[Perfil] decimal(18,4) NULL,
+[Cargo] varchar(100) NULL,
+[Acesso Tablita] decimal(18,4) NULL,
+[IBGE Estado] decimal(18,4) NULL,
+[Estado] varchar(50) NULL,
+[IBGE Cidade] varchar(100) NULL,
+[Cidade] varchar(100) NULL,
+[Habilitado] bit NULL DEFAULT 0,
+[Agente] decimal(18,4) NULL,
+[Codigo] float NULL,
+[Forma de Pagamento] varchar(100) NULL,
+[Valor] decimal(18,4) NULL,
+[Bairro] varchar(100) NULL,
+[CEP] varchar(10) NULL,
+[CPF] varchar(20) NULL,
+[Carteira Profissional] varchar(100) NULL,
+[Complemento] varchar(255) NULL,
+[DDD] varchar(100) NULL,
+[Data Admissão] datetime NULL,
+[Data Atualização] datetime NULL,
+[Data Demissão] datetime NULL,
+[Data Nascimento] datetime NULL,
+[Endereço] varchar(255) NULL,
+[Numero] int NULL,
+[Observação] varchar(255) NULL,
+[Operador] varchar(100) NULL,
+[RG] varchar(20) NULL,
+[Setor] varchar(100) NULL,
+[Tablita] bit NULL DEFAULT 0,
+[Telefone] varchar(20) NULL
+)
+GO
+CREATE TABLE [Funcionários Acesso] (
+[Código Funcionário] int NULL,
+[Loja] int NULL,
+[Incluir] bit NULL DEFAULT 0,
+[Gravar] bit NULL DEFAULT 0,
+[Modulo] varchar(50) NULL,
+[Tela] varchar(100) NULL,
+[Código Loja] int NULL,
+[Excluir] bit NULL DEFAULT 0,
+[Marcar] bit NULL DEFAULT 0,
+[Visualizar] bit NULL DEFAULT 0,
+[Versao] int NULL
+)
+GO
+CREATE TABLE [Funcionarios Cadastro Telas] (
+[TELA] varchar(100) NULL,
+[MODULO] varchar(100) NULL
+)
+GO
+CREATE TABLE [G-ECF Ativo] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [G-ECF Comandos] (
+[G-Ecf Pagamentos] varchar(100) NULL,
+[Nsu] decimal(18,4) NULL,
+[ImpressaoBloqueada] decimal(18,4) NULL,
+[Servidor G-ECF] varchar(100) NULL,
+[Finalizado] bit NULL DEFAULT 0,
+[Funcao] varchar(100) NULL,
+[Nº Cupom] int NULL
+)
+GO
+CREATE TABLE [G-ECF Configurações] (
+[Porta ECF] int NULL,
+[Série Ecf] varchar(100) NULL,
+[CNPJ_ECF] varchar(20) NULL,
+[Modelo ECF] varchar(100) NULL
+)
+GO
+CREATE TABLE [G-ECF Dados] (
+[Nsu] decimal(18,4) NULL,
+[Contador Inteiros] int NULL,
+[Código Produto] float NULL
+)
+GO
+CREATE TABLE [G-ECF Pagamentos] (
+[Nsu] decimal(18,4) NULL,
+[Dinheiro] decimal(18,4) NULL,
+[Cheque] decimal(18,4) NULL,
+[Cartao] decimal(18,4) NULL,
+[Ticket] decimal(18,4) NULL,
+[Contra Vale] varchar(100) NULL,
+[Assinada] varchar(100) NULL,
+[Cortesia] varchar(100) NULL,
+[Acrescimo/Desconto] decimal(18,4) NULL,
+[Acrescimo] decimal(18,4) NULL,
+[CPF] varchar(20) NULL,
+[Tela] varchar(100) NULL,
+[Texto Promocional] varchar(255) NULL,
+[Cliente] varchar(100) NULL,
+[Endereco] varchar(255) NULL,
+[Contra Vale Retorno] varchar(255) NULL,
+[Texto Gerencial] varchar(255) NULL,
+[Numero Inicio] int NULL,
+[Numero Fim] int NULL,
+[Por Serial] varchar(100) NULL,
+[Consumacao] decimal(18,4) NULL,
+[TaxaEntrega] decimal(18,4) NULL,
+[ValorTotalConta] decimal(18,4) NULL,
+[ValorSubTotalConta] decimal(18,4) NULL,
+[Cidade] varchar(100) NULL,
+[nomeSetorVenda] varchar(100) NULL,
+[GuidVenda] varchar(50) NULL,
+[TaxaServico] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [G-ECF Realizados] (
+[Nsu] varchar(100) NULL,
+[Funcao] varchar(100) NULL,
+[Data/Hora] datetime NULL,
+[COO] int NULL,
+[Serie ECF] varchar(100) NULL,
+[Numero ECF] int NULL
+)
+GO
+CREATE TABLE [GECFCartoes] (
+[NSU] decimal(18,4) NULL,
+[NomeCartao] varchar(100) NULL,
+[ValorCartao] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Giro de Mesas] (
+[Mesa] int NULL,
+[Faturamento] varchar(100) NULL,
+[Data Caixa] datetime NULL
+)
+GO
+CREATE TABLE [Grupo Subgrupo] (
+[Código] int IDENTITY(1,1) NOT NULL,
+[Descrição] varchar(255) NULL,
+[Ordem] int NULL,
+[Exibir na Venda] bit NULL DEFAULT 0,
+[Grupo] varchar(100) NULL,
+[Loja] int NOT NULL,
+[Pedido Completo] decimal(18,4) NULL,
+[Não] varchar(100) NULL,
+[foi] varchar(100) NULL,
+[possível] varchar(100) NULL,
+[completar] varchar(100) NULL,
+[a] varchar(100) NULL,
+[importação] int NULL,
+[Data Atualização] datetime NULL,
+[Operador] varchar(100) NULL,
+[CodigoFase] int NULL,
+CONSTRAINT [PK_Grupo Subgrupo] PRIMARY KEY ([Código], [Loja])
+)
+GO
+CREATE TABLE [GRUPOMATERIAL] (
+[NM_DESCRICAO] varchar(255) NULL,
+[GRUPO_ID] int NULL,
+[LOJA_ID] int NULL
+)
+GO
+CREATE TABLE [IBGE Municipio] (
+[CODIGO IBGE] int NULL,
+[MUNICIPIO] varchar(100) NULL
+)
+GO
+CREATE TABLE [IBGE UF] (
+[Codigo IBGE] int NULL,
+[Sigla UF] varchar(2) NULL,
+[NOME UF] varchar(2) NULL
+)
+GO
+CREATE TABLE [ImpressorasCodigos] (
+[Foto] varchar(100) NULL,
+[Código Impressora] int NULL,
+[Modelo Impressora] varchar(100) NULL,
+[Expandido] varchar(100) NULL,
+[Normal] varchar(100) NULL,
+[Corte Total] decimal(18,4) NULL,
+[Corte Parcial] varchar(100) NULL,
+[Logotipo] int NULL
+)
+GO
+CREATE TABLE [Imprime Monitor] (
+[produto] varchar(100) NULL,
+[observação] varchar(255) NULL,
+[deleta] bit NULL DEFAULT 0,
+[contador] int IDENTITY(1,1) NOT NULL,
+[terminal] int NULL,
+[View Setor BAR] varchar(100) NULL,
+[View Setor COPA] varchar(100) NULL,
+[View Setor COZINHA] varchar(100) NULL,
+[View Setor NENHUM] varchar(100) NULL,
+[loja] int NULL,
+[Imp Obs] bit NULL DEFAULT 0,
+[Imp Agrup] bit NULL DEFAULT 0,
+[Contador Inteiros] int NULL,
+[Código Produto] float NULL,
+[GuidVenda] varchar(50) NULL,
+[Local Impressão] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Quantidade] decimal(18,4) NULL,
+[item Produto] varchar(100) NULL,
+[item Quantidade] decimal(18,4) NULL,
+[item Condimento] varchar(100) NULL,
+[Cupom Balcao] decimal(18,4) NULL,
+[Quantidade Produzida] decimal(18,4) NULL,
+[item Local] varchar(100) NULL,
+[item Apagado] bit NULL DEFAULT 0,
+[m Esa] decimal(18,4) NULL,
+[Entregar Mesa] int NULL,
+[Cupom Entrega] decimal(18,4) NULL,
+[Retirada Balcao] bit NULL DEFAULT 0,
+[Nome Balcao] varchar(100) NULL,
+[item Um3] bit NULL DEFAULT 0,
+[item Count] decimal(18,4) NULL,
+[Frm Venda] varchar(100) NULL,
+[item Cancelado] bit NULL DEFAULT 0,
+[guid Venda Gravar] varchar(50) NULL,
+CONSTRAINT [PK_Imprime Monitor] PRIMARY KEY ([contador])
+)
+GO
+CREATE TABLE [IntegracaoPedidosOnline] (
+[NomeIntegracao] varchar(100) NULL,
+[CodigoIntegracao] int NULL,
+[Loja] int NULL,
+[Comissao] decimal(18,4) NULL,
+[DataAtualizacao] datetime NULL,
+[DiaMesFechamentoFatura] int NULL,
+[DiaMesVencimento] int NULL,
+[GerarContasAPagar] bit NULL DEFAULT 0,
+[Operador] varchar(100) NULL,
+[Plano Contas 1] varchar(100) NULL,
+[Plano Contas 2] varchar(100) NULL,
+[TipoComissao] varchar(20) NULL
+)
+GO
+CREATE TABLE [Inventario] (
+[Inventário] varchar(100) NULL,
+[Código Produto] float NULL,
+[Loja] int NULL,
+[Data] datetime NULL,
+[Código Estoque] decimal(18,4) NULL,
+[Dividido por] varchar(100) NULL,
+[Diferença] varchar(100) NULL,
+[Código Inventario] int NULL,
+[Operador] varchar(100) NULL,
+[Estoque] decimal(18,4) NULL,
+[Unidade] varchar(100) NULL,
+[Valor] decimal(18,4) NULL,
+[Motivo] varchar(255) NULL,
+[Código] int NULL,
+[Produto] varchar(100) NULL,
+[Inventario] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Quantidade Contada] decimal(18,4) NULL,
+[Quantidade Estoque] decimal(18,4) NULL,
+[Quantidade Atual] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Inventario Local] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [Inventario Pendente] (
+[Código Produto] float NULL,
+[Loja] int NULL,
+[Nome Inventario] varchar(100) NULL,
+[Data] datetime NULL,
+[Operador] varchar(100) NULL,
+[Nome] varchar(100) NULL,
+[Inventario] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Inventário] varchar(100) NULL,
+[Estoque] decimal(18,4) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Valor] decimal(18,4) NULL,
+[Unidade] varchar(100) NULL,
+[Dividido Por] varchar(100) NULL,
+[Un Compra] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
+[Código Estoque] decimal(18,4) NULL,
+[Diferença] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [INVETARIO_SPED] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [Invetario_SPED_Auxiliar] (
+[STATUS] int NULL,
+[Data_Referencia] datetime NULL
+)
+GO
+CREATE TABLE [itenshappyhour] (
+[CONTADORPRODUTOS] int NULL,
+[ContadorUnico] int NULL,
+[MESA] int NULL,
+[CodProdutoHappyHour] int NULL,
+[QTDDISPONIVEL] decimal(18,4) NULL,
+[QtdOriginal] decimal(18,4) NULL,
+[codloja] int NULL
+)
+GO
+CREATE TABLE [Live Status] (
+[Exportando] int NULL,
+[Data/Hora] datetime NULL
+)
+GO
+CREATE TABLE [Livro Caixa] (
+[Entrada] decimal(18,4) NULL,
+[Saida] bit NULL DEFAULT 0,
+[Código Conta] int NULL,
+[Loja] int NULL,
+[Deletado] decimal(18,4) NULL,
+[Data Lançamento] datetime NULL,
+[Controle] int IDENTITY(1,1) NOT NULL,
+[GUID] varchar(50) NULL,
+[N Controle] int NULL,
+[N Controle Recebimento] int NULL,
+[Compensado] decimal(18,4) NULL,
+[Cheque] varchar(100) NULL,
+[Fornecedor] varchar(100) NULL,
+[Número Documento] int NULL,
+[Histórico1] varchar(255) NULL,
+[Saldo] decimal(18,4) NULL,
+[Automático] varchar(100) NULL,
+[Código Barras] float NULL,
+[Data Emissao Novo] datetime NULL,
+[Data Emissão] datetime NULL,
+[Histórico2] varchar(255) NULL,
+[Histórico3] varchar(255) NULL,
+[Plano de Contas] varchar(100) NULL,
+[Plano de Contas2] varchar(100) NULL,
+[Transfere] varchar(100) NULL,
+[Valor Original] decimal(18,4) NULL,
+CONSTRAINT [PK_Livro Caixa] PRIMARY KEY ([Controle])
+)
+GO
+CREATE TABLE [Livros Fiscais] (
+[Nº ECF Estabelecimento] varchar(100) NULL,
+[Nº Serie ECF] varchar(100) NULL,
+[Data Operação] datetime NULL,
+[EmitirLeituraMensal] bit NULL DEFAULT 0,
+[Data Movimento] datetime NULL,
+[coo final] varchar(100) NULL,
+[tg final] varchar(100) NULL,
+[Gravar em Moviment] decimal(18,4) NULL,
+[Nº Caixa] int NULL,
+[Nº Fechamento] int NULL,
+[Contador] int IDENTITY(1,1) NOT NULL,
+[Nº] varchar(100) NULL,
+[Serie] varchar(50) NULL,
+[ECF] varchar(100) NULL,
+[Loja] int NULL,
+[Contador Z Final] int NULL,
+CONSTRAINT [PK_Livros Fiscais] PRIMARY KEY ([Contador])
+)
+GO
+CREATE TABLE [Livros Fiscais Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em Moviment] decimal(18,4) NULL,
+[Loja] int NULL
+)
+GO
+CREATE TABLE [loja_usuario] (
+[Funcionários] varchar(100) NULL,
+[F] varchar(100) NULL,
+[usuario] decimal(18,4) NULL,
+[Funcionários Acesso] varchar(100) NULL,
+[A] varchar(100) NULL,
+[B] varchar(100) NULL,
+[Loja] int NULL
+)
+GO
+CREATE TABLE [Lojas] (
+[NOME LOJA] varchar(100) NULL,
+[DataCardapio] datetime NULL,
+[Código Loja] int NOT NULL,
+[SERIE] varchar(50) NULL,
+[NOMECERTIFICADO] varchar(100) NULL,
+[CNAE] varchar(100) NULL,
+[InscricaoMunicipal] varchar(20) NULL,
+[CNPJ] varchar(20) NULL,
+[Estado] varchar(50) NULL,
+[Cidade] varchar(100) NULL,
+[IBGE Cidade] varchar(100) NULL,
+[Inscrição Estadual] varchar(20) NULL,
+[Razão Social] varchar(100) NULL,
+[Endereço] varchar(255) NULL,
+[Número] int NULL,
+[Complemento] varchar(255) NULL,
+[CEP] varchar(10) NULL,
+[Telefone] varchar(20) NULL,
+[Fax] varchar(20) NULL,
+[Operador] varchar(100) NULL,
+[Data Atualização] datetime NULL,
+[Bairro] varchar(100) NULL,
+[DDD] varchar(100) NULL,
+[Marcar] bit NULL DEFAULT 0,
+[Loja] int NULL,
+[Produto] varchar(100) NULL,
+[Clientes] varchar(100) NULL,
+[C] varchar(100) NULL,
+[Taxa Franquia] varchar(100) NULL,
+[Taxa Propaganda] varchar(100) NULL,
+[Marcado] bit NULL DEFAULT 0,
+[Código] int NULL,
+[propria] decimal(18,4) NULL,
+[IBGE Estado] decimal(18,4) NULL,
+[usa_fli] bit NULL DEFAULT 0,
+[CRC_Contador] int NULL,
+[ID_MODELOLOJA] varchar(50) NULL,
+[Central] decimal(18,4) NULL,
+[Ultimo Envio] datetime NULL,
+[Ultima Atualização] varchar(100) NULL,
+[CRT] varchar(100) NULL,
+[TipoTaxa] int NULL,
+[Periodo] varchar(100) NULL,
+[DataVencimento] datetime NULL,
+[ControleRemessaDebitoAutomatico] decimal(18,4) NULL,
+[RemessaGerada] varchar(100) NULL,
+[UF] varchar(2) NULL,
+[loja_usuario] varchar(100) NULL,
+[Total Taxas] decimal(18,4) NULL,
+[CGC] varchar(100) NULL,
+[CPF] varchar(20) NULL,
+[E-mail] varchar(255) NULL,
+[Nome Cliente] varchar(100) NULL,
+[Numero] int NULL,
+[TIPO_PESSOA] int NULL,
+[chave_nfe] varchar(255) NULL,
+[Ambiente] varchar(100) NULL,
+[Contato] varchar(100) NULL,
+[DDI] varchar(100) NULL,
+[Data Abertura] datetime NULL,
+[Endereco de Webservice] varchar(255) NULL,
+[Metragem] varchar(100) NULL,
+[Observação] varchar(255) NULL,
+[País] varchar(100) NULL,
+[Vencimento Contrato] varchar(100) NULL,
+[AgenciaBancaria] varchar(100) NULL,
+[AliquotaSN] varchar(100) NULL,
+[CODIGO_AREA] int NULL,
+[CodigoBanco] int NULL,
+[ContaCorrente] varchar(100) NULL,
+[DigitoAgencia] varchar(100) NULL,
+[DigitoContaCorrente] varchar(100) NULL,
+[DocIdentificacaoProprietarioConta] varchar(100) NULL,
+[NomeAgenciaBancaria] varchar(100) NULL,
+[NomeProprietarioContaCorrente] varchar(100) NULL,
+[Num_NFe_Atual] varchar(100) NULL,
+[ReceberEmail] varchar(255) NULL,
+[AREA] varchar(100) NULL,
+[CODIGO] float NULL,
+[ID_MIX] int NULL,
+[MODELO] varchar(50) NULL,
+[NOME] varchar(100) NULL,
+CONSTRAINT [PK_Lojas] PRIMARY KEY ([Código Loja])
+)
+GO
+CREATE TABLE [Mapa Resumo] (
+[Nº Serie ECF] varchar(100) NULL,
+[Nº ECF] int NULL,
+[Data Movimento] datetime NULL,
+[Nº Loja] int NULL,
+[CRZ] int NULL,
+[COO] int NULL,
+[CRO] int NULL,
+[Venda Bruta] varchar(100) NULL,
+[Data/Hora Instalacao SB] datetime NULL,
+[MF Adicional] varchar(100) NULL,
+[Tipo ECF] int NULL,
+[Marca ECF] varchar(100) NULL,
+[Modelo ECF] varchar(100) NULL,
+[Versao do SB] int NULL,
+[Nº Ordem Usuario] int NULL,
+[Data/Hora Emissao Z] datetime NULL,
+[Totalizador Geral] decimal(18,4) NULL,
+[Z Automatica] varchar(100) NULL,
+[TP 01] varchar(100) NULL,
+[TP 02] varchar(100) NULL,
+[TP 03] varchar(100) NULL,
+[TP 04] varchar(100) NULL,
+[TP 05] varchar(100) NULL,
+[TP 06] varchar(100) NULL,
+[TP 07] varchar(100) NULL,
+[TP 08] varchar(100) NULL,
+[TP 09] varchar(100) NULL,
+[TP 10] varchar(100) NULL,
+[TP 11] varchar(100) NULL,
+[TP 12] varchar(100) NULL,
+[TP 13] varchar(100) NULL,
+[TP 14] varchar(100) NULL,
+[TP 15] varchar(100) NULL,
+[TP 16] varchar(100) NULL,
+[Tipo TP 01] int NULL,
+[Tipo TP 02] int NULL,
+[Tipo TP 03] int NULL,
+[Tipo TP 04] int NULL,
+[Tipo TP 05] int NULL,
+[Tipo TP 06] int NULL,
+[Tipo TP 07] int NULL,
+[Tipo TP 08] int NULL,
+[Tipo TP 09] int NULL,
+[Tipo TP 10] int NULL,
+[Tipo TP 11] int NULL,
+[Tipo TP 12] int NULL,
+[Tipo TP 13] int NULL,
+[Tipo TP 14] int NULL,
+[Tipo TP 15] int NULL,
+[Tipo TP 16] int NULL,
+[Base Calculo TP 01] decimal(18,4) NULL,
+[Base Calculo TP 02] decimal(18,4) NULL,
+[Base Calculo TP 03] decimal(18,4) NULL,
+[Base Calculo TP 04] decimal(18,4) NULL,
+[Base Calculo TP 05] decimal(18,4) NULL,
+[Base Calculo TP 06] decimal(18,4) NULL,
+[Base Calculo TP 07] decimal(18,4) NULL,
+[Base Calculo TP 08] decimal(18,4) NULL,
+[Base Calculo TP 09] decimal(18,4) NULL,
+[Base Calculo TP 10] decimal(18,4) NULL,
+[Base Calculo TP 11] decimal(18,4) NULL,
+[Base Calculo TP 12] decimal(18,4) NULL,
+[Base Calculo TP 13] decimal(18,4) NULL,
+[Base Calculo TP 14] decimal(18,4) NULL,
+[Base Calculo TP 15] decimal(18,4) NULL,
+[Base Calculo TP 16] decimal(18,4) NULL,
+[Nº Caixa] int NULL,
+[Totalizador de Insencao de ICMS] decimal(18,4) NULL,
+[Totalizador de Nao Incidencia de ICMS] decimal(18,4) NULL,
+[Totalizador de Substituicao Tributaria de ICMS] decimal(18,4) NULL,
+[Totalizador de Insencao de ISSQN] decimal(18,4) NULL,
+[Totalizador de Nao Incidencia de ISSQN] decimal(18,4) NULL,
+[Totalizador de Substituicao Tributaria de ISSQN] decimal(18,4) NULL,
+[Totalizador de Descontos em ICMS] decimal(18,4) NULL,
+[Totalizador de Descontos em ISSQN] decimal(18,4) NULL,
+[Totalizador de Acrescimos em ICMS] decimal(18,4) NULL,
+[Totalizador de Acrescimos em ISSQN] decimal(18,4) NULL,
+[Totalizador de Cancelamentos em ICMS] decimal(18,4) NULL,
+[Totalizador de Cancelamentos em ISSQN] decimal(18,4) NULL,
+[Totalizadores Parciais Nao Sujeitos ao ICMS] decimal(18,4) NULL,
+[Totalizador de Sangria] decimal(18,4) NULL,
+[Totalizador de Suprimento] decimal(18,4) NULL,
+[Totalizador de Cancelamentos de Nao Fiscais] decimal(18,4) NULL,
+[Totalizador de Descontos de Nao Fiscais] decimal(18,4) NULL,
+[Totalizador de Acrescimos de Nao Fiscais] decimal(18,4) NULL,
+[Incidencia Desconto ISSQN] decimal(18,4) NULL,
+[CNPJ] varchar(20) NULL,
+[IE] varchar(20) NULL,
+[Gravar em Moviment] decimal(18,4) NULL,
+[ID] int IDENTITY(1,1) NOT NULL,
+[Manual] varchar(100) NULL,
+[Nº Fechamento] int NULL,
+[Venda Líquida] varchar(100) NULL,
+[FLVALIDAPAFECF] varchar(100) NULL,
+[R] varchar(100) NULL,
+[Código Loja] int NULL,
+[Versao] int NULL,
+CONSTRAINT [PK_Mapa Resumo] PRIMARY KEY ([ID])
+)
+GO
+CREATE TABLE [Mapa Resumo Local] (
+[Nº Serie ECF] varchar(100) NULL,
+[Data Movimento] datetime NULL,
+[Nº Loja] int NULL,
+[Nº ECF] int NULL,
+[CRZ] int NULL,
+[COO] int NULL,
+[CRO] int NULL,
+[Venda Bruta] varchar(100) NULL,
+[Data/Hora Instalacao SB] datetime NULL,
+[MF Adicional] varchar(100) NULL,
+[Tipo ECF] int NULL,
+[Marca ECF] varchar(100) NULL,
+[Modelo ECF] varchar(100) NULL,
+[Versao do SB] int NULL,
+[Nº Ordem Usuario] int NULL,
+[Data/Hora Emissao Z] datetime NULL,
+[Totalizador Geral] decimal(18,4) NULL,
+[Z Automatica] varchar(100) NULL,
+[TP 01] varchar(100) NULL,
+[TP 02] varchar(100) NULL,
+[TP 03] varchar(100) NULL,
+[TP 04] varchar(100) NULL,
+[TP 05] varchar(100) NULL,
+[TP 06] varchar(100) NULL,
+[TP 07] varchar(100) NULL,
+[TP 08] varchar(100) NULL,
+[TP 09] varchar(100) NULL,
+[TP 10] varchar(100) NULL,
+[TP 11] varchar(100) NULL,
+[TP 12] varchar(100) NULL,
+[TP 13] varchar(100) NULL,
+[TP 14] varchar(100) NULL,
+[TP 15] varchar(100) NULL,
+[TP 16] varchar(100) NULL,
+[Tipo TP 01] int NULL,
+[Tipo TP 02] int NULL,
+[Tipo TP 03] int NULL,
+[Tipo TP 04] int NULL,
+[Tipo TP 05] int NULL,
+[Tipo TP 06] int NULL,
+[Tipo TP 07] int NULL,
+[Tipo TP 08] int NULL,
+[Tipo TP 09] int NULL,
+[Tipo TP 10] int NULL,
+[Tipo TP 11] int NULL,
+[Tipo TP 12] int NULL,
+[Tipo TP 13] int NULL,
+[Tipo TP 14] int NULL,
+[Tipo TP 15] int NULL,
+[Tipo TP 16] int NULL,
+[Base Calculo TP 01] decimal(18,4) NULL,
+[Base Calculo TP 02] decimal(18,4) NULL,
+[Base Calculo TP 03] decimal(18,4) NULL,
+[Base Calculo TP 04] decimal(18,4) NULL,
+[Base Calculo TP 05] decimal(18,4) NULL,
+[Base Calculo TP 06] decimal(18,4) NULL,
+[Base Calculo TP 07] decimal(18,4) NULL,
+[Base Calculo TP 08] decimal(18,4) NULL,
+[Base Calculo TP 09] decimal(18,4) NULL,
+[Base Calculo TP 10] decimal(18,4) NULL,
+[Base Calculo TP 11] decimal(18,4) NULL,
+[Base Calculo TP 12] decimal(18,4) NULL,
+[Base Calculo TP 13] decimal(18,4) NULL,
+[Base Calculo TP 14] decimal(18,4) NULL,
+[Base Calculo TP 15] decimal(18,4) NULL,
+[Base Calculo TP 16] decimal(18,4) NULL,
+[Nº Caixa] int NULL,
+[Totalizador de Insencao de ICMS] decimal(18,4) NULL,
+[Totalizador de Nao Incidencia de ICMS] decimal(18,4) NULL,
+[Totalizador de Substituicao Tributaria de ICMS] decimal(18,4) NULL,
+[Totalizador de Insencao de ISSQN] decimal(18,4) NULL,
+[Totalizador de Nao Incidencia de ISSQN] decimal(18,4) NULL,
+[Totalizador de Substituicao Tributaria de ISSQN] decimal(18,4) NULL,
+[Totalizador de Descontos em ICMS] decimal(18,4) NULL,
+[Totalizador de Descontos em ISSQN] decimal(18,4) NULL,
+[Totalizador de Acrescimos em ICMS] decimal(18,4) NULL,
+[Totalizador de Acrescimos em ISSQN] decimal(18,4) NULL,
+[Totalizador de Cancelamentos em ICMS] decimal(18,4) NULL,
+[Totalizador de Cancelamentos em ISSQN] decimal(18,4) NULL,
+[Totalizadores Parciais Nao Sujeitos ao ICMS] decimal(18,4) NULL,
+[Totalizador de Sangria] decimal(18,4) NULL,
+[Totalizador de Suprimento] decimal(18,4) NULL,
+[Totalizador de Cancelamentos de Nao Fiscais] decimal(18,4) NULL,
+[Totalizador de Descontos de Nao Fiscais] decimal(18,4) NULL,
+[Totalizador de Acrescimos de Nao Fiscais] decimal(18,4) NULL,
+[Incidencia Desconto ISSQN] decimal(18,4) NULL,
+[CNPJ] varchar(20) NULL,
+[IE] varchar(20) NULL,
+[Gravar em Moviment] decimal(18,4) NULL,
+[ID] int IDENTITY(1,1) NOT NULL,
+[Manual] varchar(100) NULL,
+[Nº Fechamento] int NULL,
+[Venda Líquida] varchar(100) NULL,
+[FLVALIDAPAFECF] varchar(100) NULL,
+CONSTRAINT [PK_Mapa Resumo Local] PRIMARY KEY ([ID])
+)
+GO
+CREATE TABLE [MATERIAL] (
+[UNID_VENDA] int NULL
+)
+GO
+CREATE TABLE [mega_b] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [Mesas Agrupadas] (
+[Mesa Agrupada] varchar(100) NULL,
+[Mesa Principal] decimal(18,4) NULL,
+[Linha] varchar(100) NULL,
+[Trecho] varchar(100) NULL,
+[do] varchar(100) NULL,
+[Código] int NULL,
+[Declarando] varchar(100) NULL,
+[variaveis] varchar(100) NULL,
+[para] varchar(100) NULL,
+[auxiliar] varchar(100) NULL,
+[a] varchar(100) NULL,
+[query] varchar(100) NULL,
+[próxima] varchar(100) NULL,
+[consulta] varchar(100) NULL,
+[Cartão] decimal(18,4) NULL,
+[CobrarConsumacao] varchar(100) NULL,
+[Consumação] varchar(100) NULL,
+[Consumido] varchar(100) NULL,
+[Homem] varchar(100) NULL,
+[Valor Consumação] decimal(18,4) NULL,
+[Valor Consumação Homem] decimal(18,4) NULL,
+[Valor Consumação Mulher] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [MIX_MODELO_LOJA] (
+[Código Produto] float NULL,
+[CODIGO_MODELO] varchar(50) NULL,
+[Código Loja] int NULL,
+[DT_ULTIMA_ATUALIZACAO] datetime NULL,
+[Marcar] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [Modelo_Loja] (
+[Id_ModeloLoja] varchar(50) NULL,
+[Descricao] varchar(255) NULL,
+[Codigo] int NULL,
+[Sigla] varchar(100) NULL,
+[MODELOLOJA] varchar(50) NULL,
+[DT_ATUALIZACAO] datetime NULL,
+[Operador] varchar(100) NULL
+)
+GO
+CREATE TABLE [ModelosSAT] (
+[CodigoModelo] varchar(50) NULL,
+[NomeDLL] varchar(100) NULL,
+[ArquivoConfig] text NULL,
+[Modelo] varchar(50) NULL
+)
+GO
+CREATE TABLE [Modo Preparo] (
+[Loja] int NULL,
+[Código Produto] float NULL,
+[Não] varchar(100) NULL,
+[foi] varchar(100) NULL,
+[possível] varchar(100) NULL,
+[completar] varchar(100) NULL,
+[a] varchar(100) NULL,
+[importação] int NULL
+)
+GO
+CREATE TABLE [Monitor] (
+[Contador Finalização] int NULL,
+[Apagado] decimal(18,4) NULL,
+[código produto] float NULL,
+[local impressão] varchar(100) NULL,
+[mesa] int NULL,
+[nº cupom] int NULL,
+[nº cupom entrega] int NULL,
+[contador inteiros] int NULL,
+[1/3] varchar(100) NULL,
+[contador unico] int NULL,
+[ItemCancelado] bit NULL DEFAULT 0,
+[GuidVendaGravar] varchar(50) NULL
+)
+GO
+CREATE TABLE [Monitor Local] (
+[Local Impressao] varchar(100) NULL,
+[PrimaryStation] decimal(18,4) NULL,
+[SlaveStation] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Motivo Almoxarifado] (
+[Motivo] varchar(255) NULL
+)
+GO
+CREATE TABLE [Motivos Cancelamento] (
+[Cancelamento] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Cobrar Serviço] bit NULL DEFAULT 0,
+[Contador Inteiros] int NULL,
+[Código Produto] float NULL,
+[Mesa] int NULL,
+[Minuto] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Nº Controle] int NULL,
+[Número Pessoas] int NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Reserva] varchar(100) NULL,
+[Situação] varchar(100) NULL,
+[Código Cancelamento] int NULL,
+[Data Atualização] datetime NULL
+)
+GO
+CREATE TABLE [Motivos Pontos Franquia] (
+[Config Usuario Nome] varchar(100) NULL,
+[Nome Motivo] varchar(255) NULL,
+[Qtde Pontos] decimal(18,4) NULL,
+[Codigo] float NULL,
+[Maximo] bit NULL DEFAULT 0,
+[Codigo Motivo] int NULL,
+[Código Motivo] int NULL,
+[Operador] varchar(100) NULL,
+[Quantidade Ponto] decimal(18,4) NULL,
+[c Box Pesquisa] varchar(100) NULL,
+[Busca Rapida] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Movimentação] (
+[MESA] int NULL,
+[Nº Cupom Entrega] int NULL,
+[Nº Cupom Entrega central] int NULL,
+[PagamentoAlteradoCentralEntrega] decimal(18,4) NULL,
+[Capturado] decimal(18,4) NULL,
+[Encerrado] bit NULL DEFAULT 0,
+[COO] int NULL,
+[Data Entrega] datetime NULL,
+[Retirada Balcão] decimal(18,4) NULL,
+[Horario Previsto] datetime NULL,
+[Entrega Dinheiro] decimal(18,4) NULL,
+[Entrega Cheque] decimal(18,4) NULL,
+[Entrega Cartao] decimal(18,4) NULL,
+[Entrega Ticket] decimal(18,4) NULL,
+[Entrega Contra Vale] varchar(100) NULL,
+[Entrega Assinada] varchar(100) NULL,
+[Entrega Cortesia] varchar(100) NULL,
+[Entrega Troco Dinheiro] decimal(18,4) NULL,
+[Entrega Troco Ticket] decimal(18,4) NULL,
+[Repique Entrega] decimal(18,4) NULL,
+[Ja Perguntou] varchar(100) NULL,
+[Loja Destino Pedido] decimal(18,4) NULL,
+[Loja Cliente] decimal(18,4) NULL,
+[Código Produto] float NULL,
+[Impresso Pendente] bit NULL DEFAULT 0,
+[Vendas Especiais] varchar(100) NULL,
+[Terminal] int NULL,
+[Contador Unico] int IDENTITY(1,1) NOT NULL,
+[id_fracao] int NULL,
+[Numero Sequencia] int NULL,
+[Situação] varchar(50) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Preço] decimal(18,4) NULL,
+[Nº Cupom Balcão] int NULL,
+[Nome Balcão Pendente] varchar(100) NULL,
+[Impresso Fiscal] bit NULL DEFAULT 0,
+[Código] int NULL,
+[Produto] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Imposto] decimal(18,4) NULL,
+[Tributo] decimal(18,4) NULL,
+[Contador Inteiros] int NULL,
+[Contador] int NULL,
+[Inteiros] varchar(100) NULL,
+[1/3] decimal(18,4) NULL,
+[guidVenda] varchar(50) NULL,
+[nomeCliente] varchar(100) NULL,
+[Gerado] decimal(18,4) NULL,
+[CooConferenciaConta] decimal(18,4) NULL,
+[Data/Hora] datetime NULL,
+[telefone] varchar(20) NULL,
+[Nº NFD] int NULL,
+[Cobrar Consumação] decimal(18,4) NULL,
+[descontoSocioTorcedor] decimal(18,4) NULL,
+[Valor Desconto] decimal(18,4) NULL,
+[Adicional] bit NULL DEFAULT 0,
+[Cobrar Serviço] decimal(18,4) NULL,
+[Mesa Original] varchar(100) NULL,
+[Serie Fiscal] varchar(100) NULL,
+[Data Movimento ECF] datetime NULL,
+[CPFCNPJ] varchar(20) NULL,
+[AcrescimoFracionado] decimal(18,4) NULL,
+[CodProdutoPai] int NULL,
+[GuidAdicional] varchar(50) NULL,
+[Código Cliente] int NULL,
+[Nº Entrega Programada] int NULL,
+[SubTotalItem] decimal(18,4) NULL,
+[Local Impressão] varchar(100) NULL,
+[Impresso] bit NULL DEFAULT 0,
+[Tablita] bit NULL DEFAULT 0,
+[BoquetaImpresso] bit NULL DEFAULT 0,
+[Contador_Unico] int NULL,
+[loja] int NULL,
+[Mesa Antes Tranferencia] int NULL,
+[Código Adicional] int NULL,
+[Observação] varchar(255) NULL,
+[OfertaFidelidadeWeb] varchar(100) NULL,
+[Informacao] varchar(100) NULL,
+[Abateu Ponto] decimal(18,4) NULL,
+[Operador] varchar(100) NULL,
+[Pontos] decimal(18,4) NULL,
+[Horário Saída] decimal(18,4) NULL,
+[Garçom] int NULL,
+[Hora Retorno] datetime NULL,
+[Tempo Viagem] int NULL,
+[Promotor] varchar(100) NULL,
+[Créditos] decimal(18,4) NULL,
+[Preço Original] decimal(18,4) NULL,
+[Quantidade Original] decimal(18,4) NULL,
+[ItemCancelado] bit NULL DEFAULT 0,
+[Conferencia_Conta_ECF_CER_COO] varchar(100) NULL,
+[Taxa Entrega] varchar(100) NULL,
+[cpfSocioTorcedor] varchar(20) NULL,
+[ImprimirItem] bit NULL DEFAULT 0,
+[ColCodigo] int NULL,
+[Col_Item] varchar(100) NULL,
+[Quantidade Transferida] decimal(18,4) NULL,
+[Diferenca_Precos] decimal(18,4) NULL,
+[Preco_Tabela] decimal(18,4) NULL,
+[Tipo Produto] int NULL,
+[Mesa Agrupada] varchar(100) NULL,
+[DATA] datetime NULL,
+[Consumacao] varchar(100) NULL,
+[Homem] bit NULL DEFAULT 0,
+[Valor Consumação Homem] decimal(18,4) NULL,
+[Valor Consumação Mulher] decimal(18,4) NULL,
+[Vendas] decimal(18,4) NULL,
+[Consumação] varchar(100) NULL,
+[ConsumidoDentroConsumacao] decimal(18,4) NULL,
+[ConsumidoForaConsumacao] decimal(18,4) NULL,
+[Hora] datetime NULL,
+[Nome Funcionário] varchar(100) NULL,
+[ServicoConsumacao] decimal(18,4) NULL,
+[ServicoForaConsumacao] decimal(18,4) NULL,
+[Valor Consumação] decimal(18,4) NULL,
+[CPF ou CNPJ] varchar(20) NULL,
+[Código Pagamento] int NULL,
+[Desconto] decimal(18,4) NULL,
+[Tipo Cartão] varchar(100) NULL,
+[Tipo Pagamento] bit NULL DEFAULT 0,
+[Valor] decimal(18,4) NULL,
+[Comanda] varchar(100) NULL,
+[Texto Botão Touch] varchar(255) NULL,
+[Unidade] varchar(100) NULL,
+[Adicional Minimo] decimal(18,4) NULL,
+[Subgrupo] varchar(100) NULL,
+[Período] varchar(100) NULL,
+[Observação Entrega] varchar(255) NULL,
+[Forma Pagamento] varchar(100) NULL,
+[Composição] varchar(100) NULL,
+[Setor] varchar(100) NULL,
+[Controle] int NULL,
+[Troco] decimal(18,4) NULL,
+[Baixa de Estoque] bit NULL DEFAULT 0,
+[ECF] varchar(100) NULL,
+[AdicionalMinimol] decimal(18,4) NULL,
+[eIngresso] varchar(100) NULL,
+[numPedido] varchar(100) NULL,
+[nomeClientePendente] varchar(100) NULL,
+[StatusPedido] int NULL,
+[GuidNfe] varchar(50) NULL,
+[Cod_ProdutoHappyHour] int NULL,
+[Formulario] varchar(100) NULL,
+[TaxaServicoItem] decimal(18,4) NULL,
+[PrecoPromocional] decimal(18,4) NULL,
+[CpfNoCupomFiscal] varchar(20) NULL,
+[CodigoIntegracao] int NULL,
+[CodigoExterno] varchar(100) NULL,
+[PagoOnline] decimal(18,4) NULL,
+[IdFracao] int NULL,
+CONSTRAINT [PK_Movimentação] PRIMARY KEY ([Contador Unico])
+)
+GO
+CREATE TABLE [Movimentação Cofre] (
+[Numero Controle] int NULL,
+[GUID] varchar(50) NULL,
+[Nº Loja] int NULL,
+[Deletado] decimal(18,4) NULL,
+[Campo 1.14] varchar(100) NULL,
+[Campo 1.15] varchar(100) NULL,
+[Campo 1.17] varchar(100) NULL,
+[Campo 1.18] varchar(100) NULL,
+[Campo 1.2] varchar(100) NULL,
+[Campo 1.4] varchar(100) NULL,
+[Campo 1.5] varchar(100) NULL,
+[Campo 2.4] varchar(100) NULL,
+[Campo 2.6] varchar(100) NULL,
+[Campo 3.10] varchar(100) NULL,
+[Campo 3.11] varchar(100) NULL,
+[Campo 3.2] varchar(100) NULL,
+[Campo 3.3] varchar(100) NULL,
+[Campo 3.4] varchar(100) NULL,
+[Campo 3.5] varchar(100) NULL,
+[Campo 3.6] varchar(100) NULL,
+[Campo 3.7] varchar(100) NULL,
+[Campo 3.8] varchar(100) NULL,
+[Campo 3.9] varchar(100) NULL,
+[Campo 4.1] varchar(100) NULL,
+[Campo 4.2] varchar(100) NULL,
+[Campo 4.3] varchar(100) NULL,
+[Campo 4.4] varchar(100) NULL,
+[Campo 4.5] varchar(100) NULL,
+[Campo 4.6] varchar(100) NULL,
+[Código Loja] int NULL,
+[Finalizado] bit NULL DEFAULT 0,
+[Histórico] varchar(255) NULL,
+[Marcar] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [NFCeNaoProcessada] (
+[ChaveAcesso] varchar(255) NULL
+)
+GO
+CREATE TABLE [NFe] (
+[ImpressaoRetratoDanfe] varchar(100) NULL,
+[Homologacao] varchar(100) NULL,
+[VersaoEmissor] int NULL,
+[VersaoLayout] int NULL,
+[NaturezaOp] varchar(100) NULL,
+[VENDA] varchar(100) NULL,
+[AssinarXMLNFe] text NULL,
+[CaminhoRetorno] varchar(255) NULL,
+[CaminhoBackup] varchar(255) NULL,
+[CaminhoErro] varchar(255) NULL,
+[Homologacao_NFCe] varchar(100) NULL,
+[AssinarXML_NFCe] text NULL,
+[ProcessamentoSincrono_NFCe] varchar(100) NULL,
+[IndicadorPresencialDomicilioTelaEnrtega_NFCe] varchar(100) NULL,
+[ValidarNCM_NFCe] varchar(100) NULL,
+[SincronizarRelogio_NFCe] varchar(100) NULL,
+[NumeroSerie_NFCe] int NULL,
+[URL_Servico_FM_NFCe] varchar(255) NULL,
+[ApresentarTextoLeiOlhoNoImposto_NFe] varchar(255) NULL,
+[ApresentarTextoLeiOlhoNoImposto_NFCe] varchar(255) NULL,
+[NumeroNotaAtual_NFCe] int NULL,
+[Serie] varchar(50) NULL,
+[NomeCertificado] varchar(100) NULL,
+[Loja] int NULL,
+[Acrescimo] decimal(18,4) NULL,
+[BAIXOU_ESTOQUE] bit NULL DEFAULT 0,
+[Baixa de Estoque] bit NULL DEFAULT 0,
+[BaseCalculoCOFINS] decimal(18,4) NULL,
+[BaseCalculoICMS] decimal(18,4) NULL,
+[BaseCalculoPIS] decimal(18,4) NULL,
+[CFOP] varchar(100) NULL,
+[CFOP_venda] varchar(100) NULL,
+[COFINS] decimal(18,4) NULL,
+[COFINS_TIPO_CALCULO] varchar(100) NULL,
+[COFINS_VALOR] decimal(18,4) NULL,
+[COO] int NULL,
+[CSOSN] bit NULL DEFAULT 0,
+[CST] varchar(100) NULL,
+[CST_COFINS] varchar(100) NULL,
+[CST_CSOSN_Venda] decimal(18,4) NULL,
+[CST_PIS] varchar(100) NULL,
+[Cobrar Serviço] bit NULL DEFAULT 0,
+[CodigoAgenteTuristico] int NULL,
+[Composição] varchar(100) NULL,
+[Contador Inteiros] int NULL,
+[Créditos] decimal(18,4) NULL,
+[Código Adicional] int NULL,
+[Código Cliente] int NULL,
+[Código Produto] float NULL,
+[Data Movimento ECF] datetime NULL,
+[Desconto] decimal(18,4) NULL,
+[DescontoCalculoRateio] decimal(18,4) NULL,
+[Dividido por] varchar(100) NULL,
+[Fornecedor] varchar(100) NULL,
+[Garçom] varchar(100) NULL,
+[Grupo] varchar(100) NULL,
+[GuidNfe] varchar(50) NULL,
+[GuidVenda] varchar(50) NULL,
+[Hora] datetime NULL,
+[Imposto] decimal(18,4) NULL,
+[Impresso] bit NULL DEFAULT 0,
+[Local Impressão] varchar(100) NULL,
+[Loja Cliente] varchar(100) NULL,
+[Mesa Original] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Nº NFD] int NULL,
+[Nº do ECF] int NULL,
+[Não Exibir no Cardápio] bit NULL DEFAULT 0,
+[Observação] varchar(255) NULL,
+[OfertaFidelidadeWeb] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[PER_REDUCAO_BC_ICMS] decimal(18,4) NULL,
+[PIS] decimal(18,4) NULL,
+[PIS_TIPO_CALCULO] varchar(100) NULL,
+[PIS_VALOR] decimal(18,4) NULL,
+[PRECO_ITEM] decimal(18,4) NULL,
+[Pesável] varchar(100) NULL,
+[Pontos] varchar(100) NULL,
+[Preco_Promo] decimal(18,4) NULL,
+[Preço] decimal(18,4) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Produto Composto] bit NULL DEFAULT 0,
+[ProdutoHappyHour] varchar(100) NULL,
+[PromoDataFim] varchar(100) NULL,
+[PromoDataInicio] varchar(100) NULL,
+[PromoHoraFim] varchar(100) NULL,
+[PromoHoraInicio] varchar(100) NULL,
+[PromoPercentual] bit NULL DEFAULT 0,
+[Promocao] bit NULL DEFAULT 0,
+[PromocaoHabilitada] bit NULL DEFAULT 0,
+[Promotor] varchar(100) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Serie Fiscal] varchar(100) NULL,
+[SubGrupo] varchar(100) NULL,
+[TIPO_ITEM] varchar(100) NULL,
+[Terminal] int NULL,
+[Tributo] varchar(100) NULL,
+[Unidade] varchar(100) NULL,
+[ValorCOFINS] decimal(18,4) NULL,
+[ValorICMS] decimal(18,4) NULL,
+[ValorLiquido] decimal(18,4) NULL,
+[ValorPIS] decimal(18,4) NULL,
+[ValorUnitario] decimal(18,4) NULL,
+[Vários Cartões] varchar(100) NULL,
+[XmlSat] text NULL,
+[numeroItem] int NULL,
+[Bairro] varchar(100) NULL,
+[CEP] varchar(10) NULL,
+[CGC] varchar(100) NULL,
+[CNPJ] varchar(20) NULL,
+[CPF] varchar(20) NULL,
+[Cidade] varchar(100) NULL,
+[Complemento] varchar(255) NULL,
+[DDD] varchar(100) NULL,
+[E-mail] varchar(255) NULL,
+[Endereço] varchar(255) NULL,
+[Estado] varchar(50) NULL,
+[Fax] varchar(20) NULL,
+[Inscrição Estadual] varchar(20) NULL,
+[Nome Cliente] varchar(100) NULL,
+[Nome Loja] varchar(100) NULL,
+[Numero] int NULL,
+[Número] int NULL,
+[TIPO_PESSOA] int NULL,
+[Telefone] varchar(20) NULL,
+[chave_nfe] varchar(255) NULL,
+[numeroNfeOriginal] int NULL,
+[dataNfeEmitida] datetime NULL,
+[numeroNfeReferenciada] int NULL,
+[dataNfeReferenciada] datetime NULL,
+[tipoOperacaoNfeReferenciada] int NULL,
+[emitenteNfeReferenciada] bit NULL DEFAULT 0,
+[codigoModeloNfeReferenciada] varchar(50) NULL,
+[serieNfeReferenciada] varchar(100) NULL,
+[subserieNfeReferenciada] varchar(100) NULL,
+[ChaveAcesso] varchar(255) NULL,
+[numeroCaixa] int NULL,
+[AcrescimoRateio] decimal(18,4) NULL,
+[CupomDividido] varchar(100) NULL,
+[DescontoRateio] decimal(18,4) NULL,
+[Frete] decimal(18,4) NULL,
+[Seguro] varchar(100) NULL
+)
+GO
+CREATE TABLE [NumeroSessaoSat] (
+[NumeroSessao] int IDENTITY(1,1) NOT NULL,
+[Data] datetime NULL,
+CONSTRAINT [PK_NumeroSessaoSat] PRIMARY KEY ([NumeroSessao])
+)
+GO
+CREATE TABLE [Nº BNF Atual] (
+[Nº BNF Atual] bigint IDENTITY(1,1) NOT NULL,
+[Nulo] int NULL,
+[Bloqueado] bit NULL,
+[Nº Caixa] smallint NULL,
+CONSTRAINT [PK_Nº BNF Atual] PRIMARY KEY ([Nº BNF Atual])
+)
+GO
+CREATE TABLE [Nº Cupom Atual] (
+[Nº Cupom Atual] int NULL
+)
+GO
+CREATE TABLE [Nº Cupons Zerados] (
+[Data Zeramento] datetime NULL
+)
+GO
+CREATE TABLE [Nº NFe Atual] (
+[NomeCertificado] varchar(100) NULL,
+[Serie] varchar(50) NULL
+)
+GO
+CREATE TABLE [Observações] (
+[Observação] varchar(255) NULL,
+[Código Observação] int NULL,
+[Observações Subgrupos] varchar(255) NULL,
+[Subgrupo] varchar(100) NULL,
+[Código] int NULL,
+[Cobrar Serviço] bit NULL DEFAULT 0,
+[Contador Inteiros] int NULL,
+[Código Produto] float NULL,
+[Mesa] int NULL,
+[Minuto] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Nº Controle] int NULL,
+[Número Pessoas] int NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Reserva] varchar(100) NULL,
+[Situação] varchar(100) NULL,
+[Data Atualização] datetime NULL,
+[Operador] varchar(100) NULL
+)
+GO
+CREATE TABLE [Observações Subgrupos] (
+[Código Observação] int NULL,
+[Subgrupo] varchar(100) NULL,
+[Cobrar Serviço] decimal(18,4) NULL,
+[Contador Inteiros] int NULL,
+[Código Produto] float NULL,
+[Mesa] int NULL,
+[Minuto] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Nº Controle] int NULL,
+[Número Pessoas] int NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Reserva] varchar(100) NULL,
+[Situação] varchar(100) NULL
+)
+GO
+CREATE TABLE [OlhoNoImposto] (
+[Codigo] int NULL,
+[Ex] varchar(100) NULL,
+[Tabela] varchar(100) NULL,
+[AliqNac] varchar(100) NULL,
+[AliqImp] varchar(100) NULL,
+[0.0.1] varchar(100) NULL,
+[TotalTributos] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [OlhoNoImpostoDownload] (
+[NomeArquivo] text NULL,
+[DataDownload] datetime NULL
+)
+GO
+CREATE TABLE [OlhoNoImpostoNova] (
+[ImportadosFederal] bit NULL DEFAULT 0,
+[NacionalFederal] varchar(100) NULL,
+[CODIGO] int NULL,
+[EX] decimal(18,4) NULL,
+[VigenciaFim] varchar(100) NULL,
+[Estadual] varchar(100) NULL,
+[Municipal] varchar(100) NULL,
+[Chave] varchar(255) NULL,
+[Fonte] varchar(100) NULL,
+[VALOR DESCONTO] decimal(18,4) NULL,
+[ID_FRACAO] int NULL,
+[CodServicoAbrasf] decimal(18,4) NULL,
+[IndicadorExigibilidadeISS] varchar(100) NULL,
+[IndicadorIncentivoFiscal] varchar(100) NULL,
+[Movimentação] varchar(100) NULL,
+[O] varchar(100) NULL,
+[Estoque] decimal(18,4) NULL,
+[E] varchar(100) NULL,
+[Preço Original] decimal(18,4) NULL,
+[Pedidos Cancelados ECF] varchar(100) NULL
+)
+GO
+CREATE TABLE [Operacao Central de Entrega] (
+[Nº Cupom] int NULL,
+[Pedido Bloqueado] bit NULL DEFAULT 0,
+[Pedido Nao Bloqueado] bit NULL DEFAULT 0,
+[Pedido Expedido] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Operadoras] (
+[ID_OPERADORA] int NULL
+)
+GO
+CREATE TABLE [ORCAMENTO] (
+[codigo Loja] int NULL,
+[DESCONTO] decimal(18,4) NULL,
+[SUBTOTAL] decimal(18,4) NULL,
+[TOTAL] decimal(18,4) NULL,
+[VALOR_ENTREGA] decimal(18,4) NULL,
+[id Orcamento] int NULL,
+[LOJA] int NULL,
+[CANCELADO] bit NULL DEFAULT 0,
+[Código Cliente] int NULL,
+[Código Loja] int NULL,
+[Código Produto] float NULL,
+[DOCUMENTO_CLIENTE] varchar(100) NULL,
+[DTALTERACAO] datetime NULL,
+[DTCADASTRO] datetime NULL,
+[DT_ALTERACAO] datetime NULL,
+[DescontoSocioTorcedor] decimal(18,4) NULL,
+[ESTADO_ORCAMENTO] varchar(100) NULL,
+[ESTOQUE ONLINE] decimal(18,4) NULL,
+[FLG_ECF] varchar(100) NULL,
+[GuidVenda] varchar(50) NULL,
+[ID_DAV] int NULL,
+[ID_ORCAMENTO] int NULL,
+[ID_TIPO_NOTA] int NULL,
+[Nome Cliente] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[OPERADOR] varchar(100) NULL,
+[OPERADOR_ALT] varchar(100) NULL,
+[OPERADOR_CAD] varchar(100) NULL,
+[PRECO] decimal(18,4) NULL,
+[QUANTIDADE] decimal(18,4) NULL,
+[SEQ_ITEM_ORCAMENTO] int NULL,
+[lst Produto] decimal(18,4) NULL,
+[Orcamento Atual] varchar(100) NULL,
+[Codigo Produto] float NULL,
+[Item Atual] decimal(18,4) NULL,
+[Valor Desconto] decimal(18,4) NULL,
+[Config Usuario Nome] varchar(100) NULL,
+[Desconto Socio Torcedor] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [PAFECF_BLOCOVII] (
+[Estoque] decimal(18,4) NULL,
+[MovimentoECF] varchar(100) NULL
+)
+GO
+CREATE TABLE [PagamentoTefDll] (
+[GuidVenda] varchar(50) NULL,
+[RecebimentoComanda] varchar(100) NULL,
+[NsuHost] varchar(100) NULL,
+[NumeroDocumento] int NULL
+)
+GO
+CREATE TABLE [pedido] (
+[Nº Cupom] int NULL,
+[ID_PEDIDO] int NULL,
+[Código Loja] int NULL,
+[Código] int NULL,
+[Loja] int NULL,
+[STATUS] int NULL,
+[ID_PEDIDO_ORIGEM] int NULL,
+[Consignado] varchar(100) NULL,
+[Nº Caixa] int NULL,
+[PEDIDO_ITEM] varchar(100) NULL,
+[I] varchar(100) NULL,
+[Código Produto] float NULL,
+[Local Impressão] varchar(100) NULL,
+[Nº Terminal] int NULL,
+[Quantidade] decimal(18,4) NULL,
+[Acrescimo] decimal(18,4) NULL,
+[BAIXOU_ESTOQUE] bit NULL DEFAULT 0,
+[Baixa de Estoque] bit NULL DEFAULT 0,
+[BaseCalculoCOFINS] decimal(18,4) NULL,
+[BaseCalculoICMS] decimal(18,4) NULL,
+[BaseCalculoPIS] decimal(18,4) NULL,
+[CFOP] varchar(100) NULL,
+[CFOP_venda] varchar(100) NULL,
+[COFINS] decimal(18,4) NULL,
+[COFINS_TIPO_CALCULO] varchar(100) NULL,
+[COFINS_VALOR] decimal(18,4) NULL,
+[COO] int NULL,
+[CSOSN] bit NULL DEFAULT 0,
+[CST] varchar(100) NULL,
+[CST_COFINS] varchar(100) NULL,
+[CST_CSOSN_Venda] decimal(18,4) NULL,
+[CST_PIS] varchar(100) NULL,
+[Cobrar Serviço] bit NULL DEFAULT 0,
+[CodigoAgenteTuristico] int NULL,
+[Composição] varchar(100) NULL,
+[Contador Inteiros] int NULL,
+[Créditos] decimal(18,4) NULL,
+[Código Adicional] int NULL,
+[Código Cliente] int NULL,
+[Data Movimento ECF] datetime NULL,
+[Desconto] decimal(18,4) NULL,
+[DescontoCalculoRateio] decimal(18,4) NULL,
+[Dividido por] varchar(100) NULL,
+[Fornecedor] varchar(100) NULL,
+[Garçom] varchar(100) NULL,
+[Grupo] varchar(100) NULL,
+[GuidNfe] varchar(50) NULL,
+[GuidVenda] varchar(50) NULL,
+[Hora] datetime NULL,
+[Imposto] decimal(18,4) NULL,
+[Impresso] bit NULL DEFAULT 0,
+[Loja Cliente] varchar(100) NULL,
+[Mesa Original] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Nº NFD] int NULL,
+[Nº do ECF] int NULL,
+[Não Exibir no Cardápio] bit NULL DEFAULT 0,
+[Observação] varchar(255) NULL,
+[OfertaFidelidadeWeb] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[PER_REDUCAO_BC_ICMS] decimal(18,4) NULL,
+[PIS] decimal(18,4) NULL,
+[PIS_TIPO_CALCULO] varchar(100) NULL,
+[PIS_VALOR] decimal(18,4) NULL,
+[PRECO_ITEM] decimal(18,4) NULL,
+[Pesável] varchar(100) NULL,
+[Pontos] varchar(100) NULL,
+[Preco_Promo] decimal(18,4) NULL,
+[Preço] decimal(18,4) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Produto Composto] bit NULL DEFAULT 0,
+[ProdutoHappyHour] varchar(100) NULL,
+[PromoDataFim] varchar(100) NULL,
+[PromoDataInicio] varchar(100) NULL,
+[PromoHoraFim] varchar(100) NULL,
+[PromoHoraInicio] varchar(100) NULL,
+[PromoPercentual] bit NULL DEFAULT 0,
+[Promocao] bit NULL DEFAULT 0,
+[PromocaoHabilitada] bit NULL DEFAULT 0,
+[Promotor] varchar(100) NULL,
+[Serie Fiscal] varchar(100) NULL,
+[SubGrupo] varchar(100) NULL,
+[TIPO_ITEM] varchar(100) NULL,
+[Terminal] int NULL,
+[Tributo] varchar(100) NULL,
+[Unidade] varchar(100) NULL,
+[ValorCOFINS] decimal(18,4) NULL,
+[ValorICMS] decimal(18,4) NULL,
+[ValorLiquido] decimal(18,4) NULL,
+[ValorPIS] decimal(18,4) NULL,
+[ValorUnitario] decimal(18,4) NULL,
+[Vários Cartões] varchar(100) NULL,
+[XmlSat] text NULL,
+[numeroItem] int NULL,
+[Mesa Agrupada] varchar(100) NULL,
+[Codigo] float NULL,
+[Forma de Pagamento] varchar(100) NULL,
+[Valor] decimal(18,4) NULL,
+[COOSinal] varchar(100) NULL,
+[Tipo Cartão] varchar(100) NULL,
+[Forma Pagamento] varchar(100) NULL,
+[Subtotal] decimal(18,4) NULL,
+[Taxa Entrega] varchar(100) NULL,
+[Troco] decimal(18,4) NULL,
+[Valor Original] decimal(18,4) NULL,
+[SubtotalCupom] decimal(18,4) NULL,
+[COD_IDENTIFICACAO] int NULL,
+[DDD_CELULAR] varchar(20) NULL,
+[DDD_COMERCIAL] varchar(100) NULL,
+[DDD_TELEFONE_CLIENTE] varchar(20) NULL,
+[DESCONTO_ITEM] decimal(18,4) NULL,
+[DESCONTO_PEDIDO] decimal(18,4) NULL,
+[DESPESA_SERVICO] decimal(18,4) NULL,
+[DOCUMENTO_CLIENTE] varchar(100) NULL,
+[DT_ALTERACAO] datetime NULL,
+[DT_ATUALIZACAO] datetime NULL,
+[DT_CRIACAO] datetime NULL,
+[DT_ENTREGA] datetime NULL,
+[DT_RETORNO_PREVISTO] datetime NULL,
+[DescontoSocioTorcedor] decimal(18,4) NULL,
+[ENT_BAIRRO] varchar(100) NULL,
+[ENT_CEP] varchar(10) NULL,
+[ENT_CIDADE] varchar(100) NULL,
+[ENT_COMPLEMENTO] varchar(255) NULL,
+[ENT_LOGRADOURO] varchar(100) NULL,
+[ENT_NUMERO] varchar(100) NULL,
+[ENT_UF] varchar(100) NULL,
+[ESTOQUE ONLINE] bit NULL DEFAULT 0,
+[FATURA_DATA_ATUAL] bit NULL DEFAULT 0,
+[FLG_ECF] bit NULL DEFAULT 0,
+[FLG_RETIRADA] bit NULL DEFAULT 0,
+[FORMA] decimal(18,4) NULL,
+[ID_CLIENTE] int NULL,
+[ID_DAV] int NULL,
+[ID_LOJA] int NULL,
+[ID_ORCAMENTO] int NULL,
+[ID_PAGAMENTO] int NULL,
+[ID_PRODUTO] int NULL,
+[ID_PRODUTO_IMPRESSAO] int NULL,
+[ID_TIPO_NOTA] int NULL,
+[NM_CLIENTE] varchar(100) NULL,
+[NM_PRODUTO] varchar(100) NULL,
+[NUMERO_NF] int NULL,
+[Nº Fechamento] int NULL,
+[OBSERVACAO] varchar(255) NULL,
+[PERMITE_NUMIDENTIFICACAO] bit NULL DEFAULT 0,
+[PRECO] decimal(18,4) NULL,
+[QTDE_RETORNADA] decimal(18,4) NULL,
+[SEQ_ITEM_PEDIDO] int NULL,
+[STATUS_FINAL] int NULL,
+[STATUS_INICIAL] int NULL,
+[TELEFONE_CELULAR] varchar(20) NULL,
+[TELEFONE_CLIENTE] varchar(20) NULL,
+[TELEFONE_COMERCIAL] varchar(20) NULL,
+[TIPO] int NULL,
+[TOTAL] decimal(18,4) NULL,
+[TOTAL_MERCADORIAS] decimal(18,4) NULL,
+[TP_CARTAO] varchar(100) NULL,
+[ID_IDENT] int NULL,
+[Código Pagamento] int NULL,
+[Tipo Pagamento] bit NULL DEFAULT 0,
+[Quantidade Estoque] decimal(18,4) NULL,
+[CodigoIntegracao] int NULL,
+[CodigoExterno] int NULL,
+[ValorTotal] decimal(18,4) NULL,
+[PagoOnline] decimal(18,4) NULL,
+[ExibirComoAdicional] bit NULL DEFAULT 0,
+[Permitir Venda Fracionada] varchar(100) NULL,
+[Preço Venda] decimal(18,4) NULL,
+[Quantidade Maxima Adicionais] decimal(18,4) NULL,
+[Quantidade Minima Adicionais] decimal(18,4) NULL,
+[Código Funcionário] int NULL,
+[Nome Funcionário] varchar(100) NULL,
+[Adicional] varchar(100) NULL,
+[CodigoControle] int NULL,
+[GuidAdicional] varchar(50) NULL,
+[IdFracao] int NULL,
+[ProdutoCodigo] int NULL,
+[ProdutoDescricao] varchar(255) NULL,
+[ProdutoPreco] decimal(18,4) NULL,
+[Mesa] int NULL,
+[MesaAtual] varchar(100) NULL,
+[MesaOriginal] varchar(100) NULL,
+[Contador] int IDENTITY(1,1) NOT NULL,
+[Numero Sequencia] int NULL,
+CONSTRAINT [PK_pedido] PRIMARY KEY ([Contador])
+)
+GO
+CREATE TABLE [pedido_item] (
+[ID_PEDIDO] int NULL,
+[Loja] int NULL,
+[Código] int NULL,
+[ID_TIPO_NOTA] int NULL,
+[GuidNfe] varchar(50) NULL,
+[Quantidade] decimal(18,4) NULL,
+[PRECO] decimal(18,4) NULL,
+[DESCONTO_ITEM] decimal(18,4) NULL,
+[SEQ_ITEM_PEDIDO] int NULL,
+[Código Produto] float NULL,
+[STATUS] int NULL,
+[nome produto] varchar(100) NULL,
+[StatusDevolucao] int NULL,
+[BAIXOU_ESTOQUE] decimal(18,4) NULL,
+[GuidVenda] varchar(50) NULL,
+[Local Impressão] varchar(100) NULL,
+[Nº Terminal] int NULL,
+[COD_IDENTIFICACAO] int NULL,
+[CONSIGNADO] varchar(100) NULL,
+[Código Loja] int NULL,
+[DDD_CELULAR] varchar(20) NULL,
+[DDD_COMERCIAL] varchar(100) NULL,
+[DDD_TELEFONE_CLIENTE] varchar(20) NULL,
+[DESCONTO] decimal(18,4) NULL,
+[DESCONTO_PEDIDO] decimal(18,4) NULL,
+[DESPESA_SERVICO] decimal(18,4) NULL,
+[DOCUMENTO_CLIENTE] varchar(100) NULL,
+[DT_ALTERACAO] datetime NULL,
+[DT_ATUALIZACAO] datetime NULL,
+[DT_CRIACAO] datetime NULL,
+[DT_ENTREGA] datetime NULL,
+[DT_RETORNO_PREVISTO] datetime NULL,
+[DescontoSocioTorcedor] decimal(18,4) NULL,
+[ENT_BAIRRO] varchar(100) NULL,
+[ENT_CEP] varchar(10) NULL,
+[ENT_CIDADE] varchar(100) NULL,
+[ENT_COMPLEMENTO] varchar(255) NULL,
+[ENT_LOGRADOURO] varchar(100) NULL,
+[ENT_NUMERO] int NULL,
+[ENT_UF] varchar(100) NULL,
+[ESTOQUE ONLINE] bit NULL DEFAULT 0,
+[FATURA_DATA_ATUAL] bit NULL DEFAULT 0,
+[FLG_ECF] bit NULL DEFAULT 0,
+[FLG_RETIRADA] bit NULL DEFAULT 0,
+[FORMA] decimal(18,4) NULL,
+[ID_CLIENTE] int NULL,
+[ID_DAV] int NULL,
+[ID_LOJA] int NULL,
+[ID_ORCAMENTO] int NULL,
+[ID_PAGAMENTO] int NULL,
+[ID_PEDIDO_ORIGEM] int NULL,
+[ID_PRODUTO] int NULL,
+[ID_PRODUTO_IMPRESSAO] int NULL,
+[NM_CLIENTE] varchar(100) NULL,
+[NM_PRODUTO] varchar(100) NULL,
+[NUMERO_NF] int NULL,
+[Nº Caixa] int NULL,
+[Nº Cupom] int NULL,
+[Nº Fechamento] int NULL,
+[OBSERVACAO] varchar(255) NULL,
+[OPERADOR] varchar(100) NULL,
+[PERMITE_NUMIDENTIFICACAO] bit NULL DEFAULT 0,
+[QTDE_RETORNADA] decimal(18,4) NULL,
+[STATUS_FINAL] int NULL,
+[STATUS_INICIAL] int NULL,
+[SUBTOTAL] decimal(18,4) NULL,
+[TELEFONE_CELULAR] varchar(20) NULL,
+[TELEFONE_CLIENTE] varchar(20) NULL,
+[TELEFONE_COMERCIAL] varchar(20) NULL,
+[TIPO] int NULL,
+[TOTAL] decimal(18,4) NULL,
+[TOTAL_MERCADORIAS] decimal(18,4) NULL,
+[TP_CARTAO] varchar(100) NULL,
+[VALOR] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [pedido_nf] (
+[ID_PEDIDO] int NULL,
+[GuidNfe] varchar(50) NULL,
+[ID_TIPO_NOTA] int NULL,
+[Código Loja] int NULL,
+[NUMERO_NF] int NULL,
+[BAIXOU_ESTOQUE] bit NULL DEFAULT 0,
+[COD_IDENTIFICACAO] int NULL,
+[CONSIGNADO] varchar(100) NULL,
+[DDD_CELULAR] varchar(20) NULL,
+[DDD_COMERCIAL] varchar(100) NULL,
+[DDD_TELEFONE_CLIENTE] varchar(20) NULL,
+[DESCONTO] decimal(18,4) NULL,
+[DESCONTO_ITEM] decimal(18,4) NULL,
+[DESCONTO_PEDIDO] decimal(18,4) NULL,
+[DESPESA_SERVICO] decimal(18,4) NULL,
+[DOCUMENTO_CLIENTE] varchar(100) NULL,
+[DT_ALTERACAO] datetime NULL,
+[DT_ATUALIZACAO] datetime NULL,
+[DT_CRIACAO] datetime NULL,
+[DT_ENTREGA] datetime NULL,
+[DT_RETORNO_PREVISTO] datetime NULL,
+[DescontoSocioTorcedor] decimal(18,4) NULL,
+[ENT_BAIRRO] varchar(100) NULL,
+[ENT_CEP] varchar(10) NULL,
+[ENT_CIDADE] varchar(100) NULL,
+[ENT_COMPLEMENTO] varchar(255) NULL,
+[ENT_LOGRADOURO] varchar(100) NULL,
+[ENT_NUMERO] int NULL,
+[ENT_UF] varchar(100) NULL,
+[ESTOQUE ONLINE] bit NULL DEFAULT 0,
+[FATURA_DATA_ATUAL] bit NULL DEFAULT 0,
+[FLG_ECF] bit NULL DEFAULT 0,
+[FLG_RETIRADA] bit NULL DEFAULT 0,
+[FORMA] decimal(18,4) NULL,
+[GuidVenda] varchar(50) NULL,
+[ID_CLIENTE] int NULL,
+[ID_DAV] int NULL,
+[ID_LOJA] int NULL,
+[ID_ORCAMENTO] int NULL,
+[ID_PAGAMENTO] int NULL,
+[ID_PEDIDO_ORIGEM] int NULL,
+[ID_PRODUTO] int NULL,
+[ID_PRODUTO_IMPRESSAO] int NULL,
+[NM_CLIENTE] varchar(100) NULL,
+[NM_PRODUTO] varchar(100) NULL,
+[Nº Caixa] int NULL,
+[Nº Cupom] int NULL,
+[Nº Fechamento] int NULL,
+[OBSERVACAO] varchar(255) NULL,
+[OPERADOR] varchar(100) NULL,
+[PERMITE_NUMIDENTIFICACAO] bit NULL DEFAULT 0,
+[PRECO] decimal(18,4) NULL,
+[QTDE_RETORNADA] decimal(18,4) NULL,
+[QUANTIDADE] decimal(18,4) NULL,
+[SEQ_ITEM_PEDIDO] int NULL,
+[STATUS] int NULL,
+[STATUS_FINAL] int NULL,
+[STATUS_INICIAL] int NULL,
+[SUBTOTAL] decimal(18,4) NULL,
+[TELEFONE_CELULAR] varchar(20) NULL,
+[TELEFONE_CLIENTE] varchar(20) NULL,
+[TELEFONE_COMERCIAL] varchar(20) NULL,
+[TIPO] int NULL,
+[TOTAL] decimal(18,4) NULL,
+[TOTAL_MERCADORIAS] decimal(18,4) NULL,
+[TP_CARTAO] varchar(100) NULL,
+[VALOR] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [PEDIDOITEM_IDENTIFICADOR] (
+[Id_Identificacao] int NULL,
+[Código Loja] int NULL,
+[ID_PEDIDO] varchar(50) NULL,
+[DT_RETORNO] datetime NULL,
+[SEQ_ITEM_PEDIDO] int NULL
+)
+GO
+CREATE TABLE [Pedidos Cancelados] (
+[CÓDIGO PRODUTO] float NULL,
+[Loja] int NULL,
+[Data Caixa] datetime NULL,
+[Mesa] int NULL,
+[Nome Produto] varchar(100) NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Observação] varchar(255) NULL
+)
+GO
+CREATE TABLE [Pedidos Cancelados ECF] (
+[Código Produto] float NULL,
+[Nome Produto] varchar(100) NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[guidVenda] varchar(50) NULL,
+[Mesa] int NULL,
+[Data/Hora] datetime NULL
+)
+GO
+CREATE TABLE [Pedidos Cancelados Local] (
+[Operador] varchar(100) NULL,
+[Data Caixa] datetime NULL
+)
+GO
+CREATE TABLE [Pedidos Compras] (
+[Código Cotação] int NULL,
+[Nº Pedido] int NULL,
+[Quantidade Entregue] decimal(18,4) NULL,
+[Quantidade Pedido] decimal(18,4) NULL,
+[Loja] int NULL,
+[Código Produto] float NULL,
+[Código] int NULL,
+[Produto] varchar(100) NULL,
+[Data Pedido] datetime NULL,
+[Data Entrega] datetime NULL,
+[Fornecedor] varchar(100) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Nº] varchar(100) NULL,
+[Pedido] varchar(100) NULL,
+[Entrega] varchar(100) NULL,
+[Grupo] varchar(100) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Subgrupo] varchar(100) NULL,
+[Valor] decimal(18,4) NULL,
+[N Controle] varchar(100) NULL,
+[Pagamento] varchar(100) NULL,
+[Nome Loja] varchar(100) NULL,
+[Qtde] decimal(18,4) NULL,
+[Dividido por] varchar(100) NULL,
+[Preço] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Pedidos Compras Entregues] (
+[CÓDIGO PRODUTO] float NULL,
+[Loja] int NULL,
+[Valor] decimal(18,4) NULL,
+[Data Entrega] datetime NULL,
+[Grupo] varchar(100) NULL,
+[Subgrupo] varchar(100) NULL,
+[Nº Pedido] int NULL,
+[Código Fonrnecedor] int NULL,
+[Deletado] decimal(18,4) NULL,
+[Fornecedor] varchar(100) NULL,
+[R] varchar(100) NULL,
+[Data Pedido] datetime NULL,
+[NF] varchar(100) NULL,
+[Quantidade Entregue] decimal(18,4) NULL,
+[Código] int NULL,
+[Produto] varchar(100) NULL,
+[Data] datetime NULL,
+[Dividido por] varchar(100) NULL,
+[%] decimal(18,4) NULL,
+[Valor Total NF] decimal(18,4) NULL,
+[Plano de Contas] varchar(100) NULL,
+[Plano de Contas2] varchar(100) NULL,
+[Estoque] decimal(18,4) NULL,
+[Bonificado] decimal(18,4) NULL,
+[Nº] varchar(100) NULL,
+[Pedido] varchar(100) NULL,
+[CGC Fornecedor] varchar(100) NULL,
+[CGC Transportadora] int NULL,
+[Data Emissão] datetime NULL,
+[Estado] varchar(50) NULL,
+[Estado Transportadora] int NULL,
+[Frete por Conta] decimal(18,4) NULL,
+[Inscrição Estadual] varchar(20) NULL,
+[Modelo NF] varchar(100) NULL,
+[Placa Veiculo] varchar(100) NULL,
+[Serie NF] varchar(100) NULL,
+[Transportadora] int NULL
+)
+GO
+CREATE TABLE [Pedidos Recebidos Central Entrega] (
+[Nº Cupom] int NULL,
+[Nº Cupom Central] int NULL
+)
+GO
+CREATE TABLE [PedidosOnline] (
+[CodigoIntegracao] int NULL,
+[CodigoExterno] varchar(100) NULL,
+[ValorTotal] decimal(18,4) NULL,
+[PagoOnline] bit NULL DEFAULT 0,
+[Data] datetime NULL
+)
+GO
+CREATE TABLE [Plano de Contas] (
+[Nome Conta] varchar(100) NULL,
+[Código Conta] int NULL,
+[Grupo DRE] varchar(100) NULL,
+[Número Plano] int NULL,
+[Plano 1] decimal(18,4) NULL,
+[Nome] varchar(100) NULL,
+[Conta] varchar(100) NULL,
+[Percentual Esperado] decimal(18,4) NULL,
+[Operador] varchar(100) NULL,
+[Tp] varchar(100) NULL,
+[Data Atualização] datetime NULL
+)
+GO
+CREATE TABLE [Poduto Marketing] (
+[Loja] int NULL,
+[Numero Dia] int NULL,
+[Dias Produto Marketing] int NULL
+)
+GO
+CREATE TABLE [Pontos Franquia] (
+[Código Loja] int NULL,
+[Data Pontuação] datetime NULL,
+[Contador] int IDENTITY(1,1) NOT NULL,
+CONSTRAINT [PK_Pontos Franquia] PRIMARY KEY ([Contador])
+)
+GO
+CREATE TABLE [Produto] (
+[estoque] decimal(18,4) NULL,
+[e] varchar(100) NULL,
+[Produto Local] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Data Caixa] datetime NULL,
+[Loja] int NULL,
+[Composição] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Preço] decimal(18,4) NULL,
+[Código Produto] float NULL,
+[Nome Produto] varchar(100) NULL,
+[Contador Inteiros] int NULL,
+[Data/Hora Venda] datetime NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] decimal(18,4) NULL,
+[Código] int NULL,
+[Cliente] varchar(100) NULL,
+[Nº] varchar(100) NULL,
+[Cupom] varchar(100) NULL,
+[Data] datetime NULL,
+[Caixa] int NULL,
+[Nº Terminal] int NULL,
+[Terminal] int NULL,
+[Grupo] varchar(100) NULL,
+[SubGrupo] varchar(100) NULL,
+[Clientes] varchar(100) NULL,
+[C] varchar(100) NULL,
+[Lojas] varchar(100) NULL,
+[L] varchar(100) NULL,
+[Unidade] varchar(100) NULL,
+[Fornecedor] varchar(100) NULL,
+[Setor] varchar(100) NULL,
+[Período] varchar(100) NULL,
+[Cortesia] decimal(18,4) NULL,
+[COO] varchar(100) NULL,
+[Nº NFD] varchar(100) NULL,
+[Nº NF] varchar(100) NULL,
+[Data Venda] datetime NULL,
+[Produto] varchar(100) NULL,
+[Garçom] decimal(18,4) NULL,
+[Vendedor] varchar(100) NULL,
+[Cobrar Serviço] decimal(18,4) NULL,
+[Nº Caixa] int NULL,
+[1/3] decimal(18,4) NULL,
+[Composto] decimal(18,4) NULL,
+[Operador Venda] varchar(100) NULL,
+[Data Movimento] datetime NULL,
+[GuidNfe] varchar(50) NULL,
+[Hora] decimal(18,4) NULL,
+[CodigoAgenteTuristico] int NULL,
+[Pendura] decimal(18,4) NULL,
+[ProdutoHappyHour] varchar(100) NULL,
+[R] varchar(100) NULL,
+[NumNFe] varchar(100) NULL,
+[GuidAdicional] varchar(50) NULL,
+[Mesa Agrupada] varchar(100) NULL,
+[Nº Dias Para Envio] int NULL,
+[Baixa de Estoque] bit NULL DEFAULT 0,
+[Nome Cliente] varchar(100) NULL,
+[Observação] varchar(255) NULL,
+[Operador] varchar(100) NULL,
+[Promotor] varchar(100) NULL,
+[Telefone] varchar(20) NULL,
+[Comanda] varchar(100) NULL,
+[Contador Unico] int NULL,
+[Encerrado] bit NULL DEFAULT 0,
+[Impresso] bit NULL DEFAULT 0,
+[Impresso Fiscal] varchar(100) NULL,
+[Local Impressão] varchar(100) NULL,
+[Loja Destino Pedido] varchar(100) NULL,
+[Numero Sequencia] int NULL,
+[Nº Cupom Balcão] int NULL,
+[Nº Cupom Entrega] int NULL,
+[Situação] varchar(100) NULL,
+[descontoSocioTorcedor] decimal(18,4) NULL,
+[Código Loja] int NULL,
+[Código Desconto] decimal(18,4) NULL,
+[Código Observação] int NULL,
+[Abate Produto Happy Hour] varchar(100) NULL,
+[Atualizacao Preço] decimal(18,4) NULL,
+[Atualização Não exibir no Cardápio] varchar(100) NULL,
+[Auditoria] varchar(100) NULL,
+[Bloquear Preço] bit NULL DEFAULT 0,
+[Botao Touch Cor 1] varchar(100) NULL,
+[Botao Touch Cor 2] varchar(100) NULL,
+[Botao Touch Cor 3] varchar(100) NULL,
+[CFOP] varchar(100) NULL,
+[COD_NCM] int NULL,
+[CST] varchar(100) NULL,
+[Cobrar Consumação] bit NULL DEFAULT 0,
+[Codigo Happy Hour] int NULL,
+[Complemento] varchar(255) NULL,
+[Créditos] decimal(18,4) NULL,
+[Código Fornecedor] int NULL,
+[Código Referência] int NULL,
+[Data Atualização] datetime NULL,
+[Data Atualização Não Exibir no Cardápio] datetime NULL,
+[Data Última Compra] datetime NULL,
+[Desconto Automatico] varchar(100) NULL,
+[Descrição Produto] varchar(255) NULL,
+[Dividido por] varchar(100) NULL,
+[Encomendado] varchar(100) NULL,
+[Estoque Online] bit NULL DEFAULT 0,
+[Exibe Adicional] bit NULL DEFAULT 0,
+[Exibe Adicional em Cascata] bit NULL DEFAULT 0,
+[Exige Observação] varchar(255) NULL,
+[IAT] varchar(100) NULL,
+[IPI] decimal(18,4) NULL,
+[IPPT] varchar(100) NULL,
+[Imposto] decimal(18,4) NULL,
+[Imprimir Boqueta] varchar(100) NULL,
+[Imprimir Monitor] varchar(100) NULL,
+[Imprimir Ticket 1 a 1] varchar(100) NULL,
+[Integracao Chopp Control] varchar(100) NULL,
+[Integracao Digitot] varchar(100) NULL,
+[Inventario no Fechamento] varchar(100) NULL,
+[Mais Vendidos] varchar(100) NULL,
+[Margem Lucro] decimal(18,4) NULL,
+[Medidor Fluxo Digitot] varchar(100) NULL,
+[Menor de Idade] varchar(100) NULL,
+[Nao Vendavel] varchar(100) NULL,
+[Nao Vender Adicional] bit NULL DEFAULT 0,
+[Novo Preço] decimal(18,4) NULL,
+[Não Exibir no Cardápio] bit NULL DEFAULT 0,
+[Ordem Mais Vendidos] varchar(100) NULL,
+[Ordem Touch] varchar(100) NULL,
+[Periodicidade Inventario] varchar(100) NULL,
+[Permitir Venda Fracionada] bit NULL DEFAULT 0,
+[Pesável] varchar(100) NULL,
+[Plano de Contas] varchar(100) NULL,
+[Plano de Contas2] varchar(100) NULL,
+[Pontos] varchar(100) NULL,
+[Pontos Para Troca] varchar(100) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Preço Venda] decimal(18,4) NULL,
+[Processado] bit NULL DEFAULT 0,
+[Produto Composto] bit NULL DEFAULT 0,
+[Produto Happy Hour] varchar(100) NULL,
+[Promo Data Fim] datetime NULL,
+[Promo Data Inicio] datetime NULL,
+[Promo Domingo] varchar(100) NULL,
+[Promo Habilitado] varchar(100) NULL,
+[Promo Hora Fim] varchar(100) NULL,
+[Promo Hora Inicio] varchar(100) NULL,
+[Promo Percentual] varchar(100) NULL,
+[Promo Preço] decimal(18,4) NULL,
+[Promo Quarta] varchar(100) NULL,
+[Promo Quinta] varchar(100) NULL,
+[Promo Sabado] varchar(100) NULL,
+[Promo Segunda] varchar(100) NULL,
+[Promo Sexta] varchar(100) NULL,
+[Promo Terça] varchar(100) NULL,
+[Quantidade Estoque] decimal(18,4) NULL,
+[Quantidade Maxima Adicionais] decimal(18,4) NULL,
+[Quantidade Mínima] decimal(18,4) NULL,
+[Quantidade Venda] decimal(18,4) NULL,
+[Receita] varchar(100) NULL,
+[Redução ICMS] decimal(18,4) NULL,
+[Tecla Terminal] varchar(100) NULL,
+[Tempo Adicional Entrega] varchar(100) NULL,
+[Texto Botao Pocket] varchar(255) NULL,
+[Texto Botão Touch] varchar(255) NULL,
+[Texto Fiscal] varchar(255) NULL,
+[Tributo] varchar(100) NULL,
+[Tributo Compra] varchar(100) NULL,
+[Um Adicional] bit NULL DEFAULT 0,
+[Unidade Compra] varchar(100) NULL,
+[Validade1] varchar(100) NULL,
+[Validade2] varchar(100) NULL,
+[Vender Apenas em Promo] varchar(100) NULL,
+[contabilizar_ticket_medio] varchar(100) NULL,
+[linha_wisr] varchar(100) NULL,
+[CFOP_Venda] varchar(100) NULL,
+[COFINS] decimal(18,4) NULL,
+[COFINS_Per_Entrada] decimal(18,4) NULL,
+[COFINS_Tipo_Calculo] varchar(100) NULL,
+[COFINS_Tipo_Calculo_Entrada] varchar(100) NULL,
+[COFINS_Valor_Entrada] decimal(18,4) NULL,
+[COFINS_valor] decimal(18,4) NULL,
+[CSOSN] bit NULL DEFAULT 0,
+[CSOSN_Entrada] bit NULL DEFAULT 0,
+[CST_COFINS] varchar(100) NULL,
+[CST_COFINS_Entrada] varchar(100) NULL,
+[CST_CSOSN_Venda] decimal(18,4) NULL,
+[CST_PIS] varchar(100) NULL,
+[CST_PIS_Entrada] varchar(100) NULL,
+[CodServicoAbrasf] decimal(18,4) NULL,
+[CodigoExportacao] int NULL,
+[CodigoNaturezaReceita] int NULL,
+[ExibirComoAdicional] bit NULL DEFAULT 0,
+[ExibirComoHappyHour] bit NULL DEFAULT 0,
+[ExigibilidadeISS] varchar(100) NULL,
+[IndicadorIncentivoFiscal] bit NULL DEFAULT 0,
+[NaturezaOperacaoISSQN] varchar(100) NULL,
+[PERMITE_NUMIDENTIFICACAO] bit NULL DEFAULT 0,
+[PER_REDUCAO_BC_ICMS] decimal(18,4) NULL,
+[PIS] decimal(18,4) NULL,
+[PIS_Per_Entrada] decimal(18,4) NULL,
+[PIS_Tipo_Calculo] varchar(100) NULL,
+[PIS_Tipo_Calculo_Entrada] varchar(100) NULL,
+[PIS_Valor_Entrada] decimal(18,4) NULL,
+[PIS_valor] decimal(18,4) NULL,
+[Quantidade Minima Adicionais] decimal(18,4) NULL,
+[TIPO_ITEM] varchar(100) NULL,
+[UtilizaCodigoBarras] bit NULL DEFAULT 0,
+[DESCONTO] decimal(18,4) NULL,
+[SEQITEM] int NULL,
+[Marcar] bit NULL DEFAULT 0,
+[DT_RETORNO] datetime NULL,
+[ID_IDENTIFICACAO] int NULL,
+[ID_LOJA] int NULL,
+[ID_PEDIDO] int NULL,
+[SEQ_ITEM_PEDIDO] int NULL,
+[BloquearTipoCalculo] varchar(100) NULL,
+[CalculoAutomatico] varchar(100) NULL,
+[Código CST] int NULL,
+[Nome CST] varchar(100) NULL,
+[ObrigatoriedadeInformacoesFiscais] bit NULL DEFAULT 0,
+[TipoCalculoPadrao] int NULL
+)
+GO
+CREATE TABLE [Produto Cortesia Cliente] (
+[Código Produto] float NULL,
+[Quantidade] decimal(18,4) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] decimal(18,4) NULL,
+[Entregue] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Produto Local] (
+[Código Produto] float NULL,
+[Nome Produto] varchar(100) NULL,
+[Preço] decimal(18,4) NULL,
+[Tributo] decimal(18,4) NULL,
+[Imposto] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Código Cliente] int NULL,
+[C] varchar(100) NULL,
+[Entrega_Programada] decimal(18,4) NULL,
+[GuidNfe] varchar(50) NULL,
+[Nº Cupom] int NULL,
+[GuidVenda] varchar(50) NULL,
+[Nº Caixa] int NULL,
+[Data Caixa] datetime NULL,
+[Loja] int NULL,
+[Composição] decimal(18,4) NULL,
+[Setor] varchar(100) NULL,
+[1/3] varchar(100) NULL,
+[Subgrupo] varchar(100) NULL,
+[Grupo] varchar(100) NULL,
+[Fornecedor] varchar(100) NULL,
+[Hora] varchar(20) NULL,
+[Garçom] varchar(100) NULL,
+[Cobrar Serviço] decimal(18,4) NULL,
+[e] varchar(100) NULL,
+[Contador Inteiros] int NULL,
+[Data/Hora Venda] datetime NULL,
+[Operador Venda] varchar(100) NULL,
+[Promotor] varchar(100) NULL,
+[Créditos] decimal(18,4) NULL,
+[Observação] varchar(255) NULL,
+[Data Venda] datetime NULL,
+[Baixa de Estoque] bit NULL DEFAULT 0,
+[CodigoAgenteTuristico] int NULL
+)
+GO
+CREATE TABLE [Produto Marketing] (
+[Código Produto] float NULL,
+[Loja] int NULL,
+[Nº Dias Para Envio] int NULL
+)
+GO
+CREATE TABLE [PRODUTO_NUMIDENT] (
+[ID_IDENT] int NULL,
+[Código Produto] float NULL,
+[COD_STATUS] int NULL,
+[Loja] int NULL,
+[COD_IDENT] int NULL,
+[DT_ATUALIZACAO] datetime NULL,
+[ESTOQUE] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [ProdutoHappyHour] (
+[CodProdutoPai] int NULL,
+[SomenteUmProduto] varchar(100) NULL,
+[CodLoja] int NULL,
+[Abate Produto Happy Hour] varchar(100) NULL,
+[Atualizacao Preço] decimal(18,4) NULL,
+[Atualização Não exibir no Cardápio] varchar(100) NULL,
+[Auditoria] varchar(100) NULL,
+[Bloquear Preço] bit NULL DEFAULT 0,
+[Botao Touch Cor 1] varchar(100) NULL,
+[Botao Touch Cor 2] varchar(100) NULL,
+[Botao Touch Cor 3] varchar(100) NULL,
+[CFOP] varchar(100) NULL,
+[CFOP_Venda] varchar(100) NULL,
+[COD_NCM] int NULL,
+[COFINS] decimal(18,4) NULL,
+[COFINS_Per_Entrada] decimal(18,4) NULL,
+[COFINS_Tipo_Calculo] varchar(100) NULL,
+[COFINS_Tipo_Calculo_Entrada] varchar(100) NULL,
+[COFINS_Valor_Entrada] decimal(18,4) NULL,
+[COFINS_valor] decimal(18,4) NULL,
+[CSOSN] bit NULL DEFAULT 0,
+[CSOSN_Entrada] bit NULL DEFAULT 0,
+[CST] varchar(100) NULL,
+[CST_COFINS] varchar(100) NULL,
+[CST_COFINS_Entrada] varchar(100) NULL,
+[CST_CSOSN_Venda] decimal(18,4) NULL,
+[CST_PIS] varchar(100) NULL,
+[CST_PIS_Entrada] varchar(100) NULL,
+[Cobrar Consumação] bit NULL DEFAULT 0,
+[Cobrar Serviço] bit NULL DEFAULT 0,
+[CodServicoAbrasf] decimal(18,4) NULL,
+[Codigo Happy Hour] int NULL,
+[CodigoExportacao] int NULL,
+[CodigoNaturezaReceita] int NULL,
+[Complemento] varchar(255) NULL,
+[Créditos] decimal(18,4) NULL,
+[Código Fornecedor] int NULL,
+[Código Produto] float NULL,
+[Código Referência] int NULL,
+[Data Atualização] datetime NULL,
+[Data Atualização Não Exibir no Cardápio] datetime NULL,
+[Data Última Compra] datetime NULL,
+[Desconto Automatico] varchar(100) NULL,
+[Descrição Produto] varchar(255) NULL,
+[Dividido por] varchar(100) NULL,
+[Encomendado] varchar(100) NULL,
+[Estoque Online] bit NULL DEFAULT 0,
+[Exibe Adicional] bit NULL DEFAULT 0,
+[Exibe Adicional em Cascata] bit NULL DEFAULT 0,
+[ExibirComoAdicional] bit NULL DEFAULT 0,
+[ExibirComoHappyHour] bit NULL DEFAULT 0,
+[Exige Observação] varchar(255) NULL,
+[ExigibilidadeISS] varchar(100) NULL,
+[Fornecedor] varchar(100) NULL,
+[Grupo] varchar(100) NULL,
+[IAT] varchar(100) NULL,
+[IPI] decimal(18,4) NULL,
+[IPPT] varchar(100) NULL,
+[Imposto] decimal(18,4) NULL,
+[Imprimir Boqueta] varchar(100) NULL,
+[Imprimir Monitor] varchar(100) NULL,
+[Imprimir Ticket 1 a 1] varchar(100) NULL,
+[IndicadorIncentivoFiscal] bit NULL DEFAULT 0,
+[Integracao Chopp Control] varchar(100) NULL,
+[Integracao Digitot] varchar(100) NULL,
+[Inventario no Fechamento] varchar(100) NULL,
+[Local Impressão] varchar(100) NULL,
+[Mais Vendidos] varchar(100) NULL,
+[Margem Lucro] decimal(18,4) NULL,
+[Medidor Fluxo Digitot] varchar(100) NULL,
+[Menor de Idade] varchar(100) NULL,
+[Nao Vendavel] varchar(100) NULL,
+[Nao Vender Adicional] bit NULL DEFAULT 0,
+[NaturezaOperacaoISSQN] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Novo Preço] decimal(18,4) NULL,
+[Não Exibir no Cardápio] bit NULL DEFAULT 0,
+[Operador] varchar(100) NULL,
+[Ordem Mais Vendidos] varchar(100) NULL,
+[Ordem Touch] varchar(100) NULL,
+[PERMITE_NUMIDENTIFICACAO] bit NULL DEFAULT 0,
+[PER_REDUCAO_BC_ICMS] decimal(18,4) NULL,
+[PIS] decimal(18,4) NULL,
+[PIS_Per_Entrada] decimal(18,4) NULL,
+[PIS_Tipo_Calculo] varchar(100) NULL,
+[PIS_Tipo_Calculo_Entrada] varchar(100) NULL,
+[PIS_Valor_Entrada] decimal(18,4) NULL,
+[PIS_valor] decimal(18,4) NULL,
+[Periodicidade Inventario] varchar(100) NULL,
+[Permitir Venda Fracionada] bit NULL DEFAULT 0,
+[Pesável] varchar(100) NULL,
+[Plano de Contas] varchar(100) NULL,
+[Plano de Contas2] varchar(100) NULL,
+[Pontos] varchar(100) NULL,
+[Pontos Para Troca] varchar(100) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Preço Venda] decimal(18,4) NULL,
+[Processado] bit NULL DEFAULT 0,
+[Produto Composto] bit NULL DEFAULT 0,
+[Produto Happy Hour] varchar(100) NULL,
+[Promo Data Fim] datetime NULL,
+[Promo Data Inicio] datetime NULL,
+[Promo Domingo] varchar(100) NULL,
+[Promo Habilitado] varchar(100) NULL,
+[Promo Hora Fim] varchar(100) NULL,
+[Promo Hora Inicio] varchar(100) NULL,
+[Promo Percentual] varchar(100) NULL,
+[Promo Preço] decimal(18,4) NULL,
+[Promo Quarta] varchar(100) NULL,
+[Promo Quinta] varchar(100) NULL,
+[Promo Sabado] varchar(100) NULL,
+[Promo Segunda] varchar(100) NULL,
+[Promo Sexta] varchar(100) NULL,
+[Promo Terça] varchar(100) NULL,
+[Quantidade Estoque] decimal(18,4) NULL,
+[Quantidade Maxima Adicionais] decimal(18,4) NULL,
+[Quantidade Minima Adicionais] decimal(18,4) NULL,
+[Quantidade Mínima] decimal(18,4) NULL,
+[Quantidade Venda] decimal(18,4) NULL,
+[Receita] varchar(100) NULL,
+[Redução ICMS] decimal(18,4) NULL,
+[Setor] varchar(100) NULL,
+[Subgrupo] varchar(100) NULL,
+[TIPO_ITEM] varchar(100) NULL,
+[Tecla Terminal] int NULL,
+[Tempo Adicional Entrega] int NULL,
+[Texto Botao Pocket] varchar(255) NULL,
+[Texto Botão Touch] varchar(255) NULL,
+[Texto Fiscal] varchar(255) NULL,
+[Tributo] varchar(100) NULL,
+[Tributo Compra] varchar(100) NULL,
+[Um Adicional] bit NULL DEFAULT 0,
+[Unidade] varchar(100) NULL,
+[Unidade Compra] varchar(100) NULL,
+[UtilizaCodigoBarras] bit NULL DEFAULT 0,
+[Validade1] varchar(100) NULL,
+[Validade2] varchar(100) NULL,
+[Vender Apenas em Promo] varchar(100) NULL,
+[contabilizar_ticket_medio] varchar(100) NULL,
+[linha_wisr] varchar(100) NULL,
+[CodProdutoHappyHour] int NULL,
+[SegundaFeira] varchar(100) NULL,
+[TercaFeira] varchar(100) NULL,
+[QuartaFeira] varchar(100) NULL,
+[QuintaFeira] varchar(100) NULL,
+[SextaFeira] varchar(100) NULL,
+[Sabado] varchar(100) NULL,
+[Domingo] varchar(100) NULL,
+[DataInicio] datetime NULL,
+[DataTermino] datetime NULL,
+[PrecoDesconto] decimal(18,4) NULL,
+[DescontoEmPercentual] decimal(18,4) NULL,
+[LancarProximoPedido] varchar(100) NULL
+)
+GO
+CREATE TABLE [Promoções] (
+[Ativa] bit NULL DEFAULT 0,
+[Código Promoção] int NULL,
+[Texto Promoção] varchar(255) NULL
+)
+GO
+CREATE TABLE [RecebimentoComandaTef] (
+[GuidVenda] varchar(50) NULL,
+[Processado] decimal(18,4) NULL,
+[Id] int IDENTITY(1,1) NOT NULL,
+[NsuGecf] varchar(100) NULL,
+CONSTRAINT [PK_RecebimentoComandaTef] PRIMARY KEY ([Id])
+)
+GO
+CREATE TABLE [Recebimentos] (
+[Loja] int NULL,
+[Data Caixa] datetime NULL,
+[Nº Caixa] int NULL,
+[Nº Fechamento] int NULL,
+[Data Operacao] datetime NULL,
+[Operador] varchar(100) NULL,
+[Tipo Pagamento] varchar(100) NULL,
+[Valor Total] decimal(18,4) NULL,
+[Data Vencimento] datetime NULL,
+[Valor Líquido] decimal(18,4) NULL,
+[Taxa] decimal(18,4) NULL,
+[Compensado] decimal(18,4) NULL,
+[Cartão] decimal(18,4) NULL,
+[Ticket] decimal(18,4) NULL,
+[Data/Hora Abertura] datetime NULL,
+[Período] varchar(100) NULL,
+[Lote] varchar(100) NULL,
+[R] varchar(100) NULL,
+[SANGRIA] decimal(18,4) NULL,
+[DINHEIRO] decimal(18,4) NULL,
+[Data] datetime NULL,
+[Caixa] int NULL,
+[Nº] varchar(100) NULL,
+[Fechamento] varchar(100) NULL,
+[NumeroDocumentoDebitoAutomatico] decimal(18,4) NULL,
+[DebitoAutomaticoCancelado] bit NULL DEFAULT 0,
+[N Controle] int NULL,
+[Adicional] bit NULL DEFAULT 0,
+[Cobrar Consumação] bit NULL DEFAULT 0,
+[Consumacao] varchar(100) NULL,
+[Contador Inteiros] int NULL,
+[Homem] bit NULL DEFAULT 0,
+[ID_FRACAO] int NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Retirada Balcão] bit NULL DEFAULT 0,
+[Valor Consumação Homem] decimal(18,4) NULL,
+[Valor Consumação Mulher] decimal(18,4) NULL,
+[Valor Desconto] decimal(18,4) NULL,
+[Vendas] decimal(18,4) NULL,
+[descontoSocioTorcedor] decimal(18,4) NULL,
+[Nome Produto] varchar(100) NULL,
+[Consumação] varchar(100) NULL,
+[Mesa Agrupada] varchar(100) NULL
+)
+GO
+CREATE TABLE [Regiao] (
+[REGIAO_ID] int NULL,
+[CODIGO_REGIAO] int NULL,
+[DESC_REGIAO] varchar(100) NULL,
+[DT_ATUALIZACAO] datetime NULL,
+[NOME_REGIAO] varchar(100) NULL,
+[Operador] varchar(100) NULL
+)
+GO
+CREATE TABLE [Regiao_Cadastro] (
+[Codigo_Regiao] int NULL,
+[Nome_regiao] varchar(100) NULL
+)
+GO
+CREATE TABLE [Relacionamento Financeiro] (
+[Controle Conta Financeira] int NULL,
+[Controle Conta a Pagar] int NULL,
+[Codigo Conta Financeira] int NULL,
+[Loja] int NULL
+)
+GO
+CREATE TABLE [Retorno TEF] (
+[Codigo] float NULL,
+[Conteudo] text NULL
+)
+GO
+CREATE TABLE [RetornosSAT] (
+[CodigoRetorno] int NULL,
+[Erro] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Sangrias Local] (
+[Tipo Pagamento] int NULL
+)
+GO
+CREATE TABLE [SatEntregaAux] (
+[GuidVenda] varchar(50) NULL,
+[ChaveCFe] varchar(255) NULL,
+[NumeroCFe] int NULL,
+[NumeroSerieCFe] varchar(50) NULL,
+[XmlSat] text NULL
+)
+GO
+CREATE TABLE [Setores] (
+[Codigo] varchar(100) NULL,
+[Código Setor] int NULL,
+[Data Atualização] datetime NULL,
+[Operador] varchar(100) NULL,
+[Setor] varchar(100) NULL,
+[Config Usuario Nome] varchar(100) NULL,
+[Nome] varchar(100) NULL,
+[c Box Pesquisa] varchar(100) NULL,
+[Busca Rapida] varchar(100) NULL
+)
+GO
+CREATE TABLE [Setores de Impressão RF] (
+[Código Setor] int NULL,
+[Setor] varchar(100) NULL,
+[Cobrar Serviço] bit NULL DEFAULT 0,
+[Contador Inteiros] int NULL,
+[Código Produto] float NULL,
+[Mesa] int NULL,
+[Minuto] varchar(100) NULL,
+[Nome Produto] varchar(100) NULL,
+[Nº Controle] int NULL,
+[Número Pessoas] int NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Reserva] varchar(100) NULL,
+[Situação] varchar(100) NULL
+)
+GO
+CREATE TABLE [SetoresPreco] (
+[CodigoLoja] int NULL,
+[CodigoEstoque] decimal(18,4) NULL,
+[CodigoSetor] int NULL,
+[PrecoVenda] decimal(18,4) NULL,
+[SetoresVenda] varchar(100) NULL
+)
+GO
+CREATE TABLE [SetoresVenda] (
+[CorTela] varchar(100) NULL,
+[Setor] varchar(100) NULL,
+[IDTIPOTELA] int NULL,
+[Ativo] bit NULL DEFAULT 0,
+[Tela] varchar(100) NULL,
+[DataCriacao] datetime NULL,
+[DataModificacao] datetime NULL,
+[ID] int IDENTITY(1,1) NOT NULL,
+CONSTRAINT [PK_SetoresVenda] PRIMARY KEY ([ID])
+)
+GO
+CREATE TABLE [Status Balcao] (
+[arz Terminal] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Status CE] (
+[Config Loja] int NULL
+)
+GO
+CREATE TABLE [Status Impressão] (
+[Destino] varchar(100) NULL,
+[Impresso] bit NULL DEFAULT 0,
+[Data] datetime NULL,
+[Guid] varchar(50) NULL
+)
+GO
+CREATE TABLE [StatusEntrega] (
+[Cliente] varchar(100) NULL
+)
+GO
+CREATE TABLE [StatusMesa] (
+[Terminal] int NULL
+)
+GO
+CREATE TABLE [Subgrupos Desconto] (
+[Subgrupo] varchar(100) NULL,
+[Codigo Desconto] decimal(18,4) NULL,
+[Código Produto] float NULL,
+[DESCONTO] decimal(18,4) NULL,
+[SEQITEM] int NULL,
+[Codigo] float NULL,
+[Get Row Cell Display Text] varchar(100) NULL
+)
+GO
+CREATE TABLE [TabelaCNIEE] (
+[CNIEE] varchar(100) NULL,
+[Tipo] int NULL,
+[Marca] varchar(100) NULL,
+[Modelo] varchar(50) NULL,
+[VersaoSB] int NULL
+)
+GO
+CREATE TABLE [Table Live] (
+[Function] varchar(100) NULL,
+[Valida Cupom] varchar(100) NULL,
+[Cancelado] bit NULL DEFAULT 0,
+[Data Caixa] datetime NULL,
+[Nome Computador] varchar(100) NULL,
+[Nº Caixa] int NULL,
+[Nº Cupom] int NULL,
+[Nº Loja] int NULL,
+[Reenvio] varchar(100) NULL,
+[Day Caixa] datetime NULL,
+[Numero Caixa] int NULL,
+[Numero Loja] int NULL,
+[Cupom Reenvio] bit NULL DEFAULT 0,
+[Cx Unifixado] decimal(18,4) NULL,
+[guid Venda Gravar] varchar(50) NULL,
+[exp Live] bit NULL DEFAULT 0,
+[Table Comp] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [Tablitas] (
+[Tablita Início] float NULL,
+[Tablita Fim] float NULL,
+[Tablita Atual] float NULL,
+[Operador] nvarchar(50) NULL,
+[Data Operação] datetime NULL,
+[Código Funcionário] int NULL,
+[Loja] int NULL
+)
+GO
+CREATE TABLE [Tef Funções ADM] (
+[Código Função] int NULL,
+[Nome Função] varchar(100) NULL
+)
+GO
+CREATE TABLE [TEFADM] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [TempInfo] (
+[RecoveryModel] varchar(100) NULL
+)
+GO
+CREATE TABLE [Terminal IP] (
+[Codigo] varchar(100) NULL,
+[Data Atualização] datetime NULL,
+[IP] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Terminal] int NULL,
+[Config Usuario Nome] varchar(100) NULL,
+[Nome] varchar(100) NULL
+)
+GO
+CREATE TABLE [terminal server] (
+[office] varchar(100) NULL,
+[terminal] int NULL,
+[balcão nfd] decimal(18,4) NULL,
+[balcão ecf] decimal(18,4) NULL,
+[mesa nfd] decimal(18,4) NULL,
+[mesa ecf] decimal(18,4) NULL,
+[cartão nfd] decimal(18,4) NULL,
+[cartão ecf] decimal(18,4) NULL,
+[entega nfd] decimal(18,4) NULL,
+[entrega ecf] decimal(18,4) NULL,
+[touch nfd] decimal(18,4) NULL,
+[touch ecf] decimal(18,4) NULL,
+[usuario] varchar(100) NULL
+)
+GO
+CREATE TABLE [Ticket 1a1 ECF] (
+[Nº Ticket] decimal(18,4) NULL,
+[Nº Terminal] int NULL
+)
+GO
+CREATE TABLE [Tickets] (
+[Código Ticket] decimal(18,4) NULL,
+[Nome Ticket] varchar(100) NULL,
+[COO] int NULL,
+[CooConferenciaConta] varchar(100) NULL,
+[DataMovimentoECF] datetime NULL,
+[NumeroSerieECFConferenciaConta] varchar(50) NULL,
+[SerieFiscal] varchar(100) NULL,
+[Nome Cartão] varchar(100) NULL,
+[Codigo] float NULL,
+[Forma de Pagamento] varchar(100) NULL,
+[Numero de Pedidos Entregue no Tempo Padrão] int NULL,
+[Tempo Adicional para Pedidos] varchar(100) NULL,
+[Tempo Entrega Padrão] varchar(100) NULL,
+[Valor] decimal(18,4) NULL,
+[Código Cartão] decimal(18,4) NULL,
+[PagamentoTef] varchar(100) NULL,
+[Tipo Pagamento] bit NULL DEFAULT 0,
+[Data Atualização] datetime NULL,
+[Desconto] decimal(18,4) NULL,
+[Dia da Semana] int NULL,
+[No Dias] int NULL,
+[Operador] varchar(100) NULL,
+[Taxa Bancária] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [TimesFutebol] (
+[NomeTime] varchar(100) NULL,
+[CodigoLoja] int NULL,
+[DataAtualizacao] datetime NULL,
+[Operador] varchar(100) NULL,
+[Versao] int NULL,
+[Código Loja] int NULL
+)
+GO
+CREATE TABLE [Tipo Midia] (
+[Midia] varchar(100) NULL,
+[TipoMidia] int NULL
+)
+GO
+CREATE TABLE [TIPOCLIENTE] (
+[NM_TIPOCLIENTE] varchar(100) NULL,
+[TIPOCLIENTE_ID] int NULL,
+[LOJA_ID] int NULL
+)
+GO
+CREATE TABLE [TIPONF_CFOP] (
+[DT_ATUALIZACAO] datetime NULL,
+[OPERADOR] varchar(100) NULL,
+[COD_CFOP_SERV] varchar(100) NULL,
+[COD_CFOP_TRIB] varchar(100) NULL,
+[COD_CFOP_SUBS] varchar(100) NULL,
+[NATUREZA_OPERACAO] varchar(100) NULL,
+[ID_TIPO_NOTA] int NULL,
+[infCpl] varchar(100) NULL,
+[CodigoTipoNota] int NULL,
+[AliquotaCOFINSPer] decimal(18,4) NULL,
+[AliquotaCOFINSValor] decimal(18,4) NULL,
+[AliquotaPISPer] decimal(18,4) NULL,
+[AliquotaPISValor] decimal(18,4) NULL,
+[COD_CST] int NULL,
+[CSOSN] bit NULL DEFAULT 0,
+[CST_COFINS] varchar(100) NULL,
+[CST_PIS] varchar(100) NULL,
+[CancelaContasAPagar] bit NULL DEFAULT 0,
+[EfetuaCreditoCliente] bit NULL DEFAULT 0,
+[FinalidadeNFe] decimal(18,4) NULL,
+[InfoAddFisco] varchar(100) NULL,
+[MovimentaEstoque] bit NULL DEFAULT 0,
+[PrecoAUsar] decimal(18,4) NULL,
+[RealizaRecebimento] bit NULL DEFAULT 0,
+[TipoCalculoCOFINS] int NULL,
+[TipoCalculoPIS] int NULL,
+[TipoDoc] int NULL,
+[Tributado] bit NULL DEFAULT 0,
+[TributadoPISCOFINS] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [TipoNota] (
+[Codigo] float NULL,
+[Saida] decimal(18,4) NULL,
+[ControlaEstoque] bit NULL DEFAULT 0,
+[ControlaIdentificador] bit NULL DEFAULT 0,
+[Descricao] varchar(255) NULL
+)
+GO
+CREATE TABLE [ToPayIntegracao] (
+[Pedido] varchar(100) NULL
+)
+GO
+CREATE TABLE [Totalizador Local] (
+[SubTotalDocumento] decimal(18,4) NULL,
+[TotalDocumento] decimal(18,4) NULL,
+[ValorPIS] decimal(18,4) NULL,
+[ValorCOFINS] decimal(18,4) NULL,
+[BaseCalculoPIS] decimal(18,4) NULL,
+[BaseCalculoCOFINS] decimal(18,4) NULL,
+[ValorICMS] decimal(18,4) NULL,
+[BaseCalculoICMS] decimal(18,4) NULL,
+[Acrescimo] decimal(18,4) NULL,
+[Desconto] decimal(18,4) NULL,
+[GuidVenda] varchar(50) NULL,
+[Nº Serie ECF] varchar(100) NULL,
+[Loja] int NULL,
+[COO] int NULL,
+[Nº Cupom] int NULL,
+[ChaveCFe] varchar(255) NULL,
+[CGC] varchar(100) NULL,
+[CPF] varchar(20) NULL,
+[Nome Cliente] varchar(100) NULL,
+[TIPO_PESSOA] int NULL,
+[totalizador] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [Transferencia Estoques] (
+[Almoxarifado] decimal(18,4) NULL,
+[Código Produto] float NULL,
+[Loja] int NULL,
+[Data] datetime NULL,
+[Nº Caixa] int NULL,
+[Nº Fechamento] int NULL,
+[Código Estoque Origem] decimal(18,4) NULL,
+[Código Estoque Destino] decimal(18,4) NULL,
+[Operador] varchar(100) NULL,
+[Código Transferencia] int NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Valor] decimal(18,4) NULL,
+[Transferência] decimal(18,4) NULL,
+[Loja Destino] varchar(100) NULL,
+[Transferência Loja] int NULL,
+[Motivo] varchar(255) NULL,
+[Parte Composto] decimal(18,4) NULL,
+[Almoxarifado Composto] decimal(18,4) NULL,
+[Perdas] varchar(100) NULL,
+[Processamento] decimal(18,4) NULL,
+[Código] int NULL,
+[Produto] varchar(100) NULL,
+[Estoque] decimal(18,4) NULL,
+[E] varchar(100) NULL
+)
+GO
+CREATE TABLE [Transferencia Mesa] (
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Nome Produto] varchar(100) NULL,
+[Código Produto] float NULL,
+[Loja] int NULL,
+[Data Caixa] datetime NULL
+)
+GO
+CREATE TABLE [Transferencia Mesa ECF] (
+[Nº Caixa] int NULL,
+[Mesa Origem] varchar(100) NULL,
+[Mesa Destino] varchar(100) NULL,
+[Código Produto] float NULL,
+[Quantidade] decimal(18,4) NULL,
+[Preço] decimal(18,4) NULL,
+[Loja] int NULL,
+[Data Caixa] datetime NULL
+)
+GO
+CREATE TABLE [TSNCESP0] (
+[codigo_esp] int NULL,
+[descricao_esp] varchar(255) NULL,
+[valorunitario_esp] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [tsncgrp0] (
+[descricao_grp] varchar(255) NULL
+)
+GO
+CREATE TABLE [TSNCPLJ0] (
+[PRECO_PLJ] decimal(18,4) NULL,
+[situacaoTRIB_PRD] varchar(100) NULL,
+[INDICEICMS_PRD] decimal(18,4) NULL,
+[Codigo_LJA] int NULL
+)
+GO
+CREATE TABLE [tsncprd0] (
+[CODIGO_PRD] int NULL,
+[DESCRICAO_PRD] varchar(255) NULL,
+[Status_prd] int NULL
+)
+GO
+CREATE TABLE [Unidades] (
+[id] int IDENTITY(1,1) NOT NULL,
+[Não] varchar(100) NULL,
+[foi] varchar(100) NULL,
+[possível] varchar(100) NULL,
+[completar] varchar(100) NULL,
+[a] varchar(100) NULL,
+[importação] int NULL,
+[Código Loja] int NULL,
+[descricao] varchar(255) NULL,
+[unidade] varchar(100) NULL,
+CONSTRAINT [PK_Unidades] PRIMARY KEY ([id])
+)
+GO
+CREATE TABLE [Vendas Especiais] (
+[Mesa] int NULL,
+[Cupom Entrega] varchar(100) NULL,
+[Cupom Balcão] varchar(100) NULL,
+[Encerrado] bit NULL DEFAULT 0,
+[Código Produto] float NULL,
+[Contador Inteiros] int NULL
+)
+GO
+CREATE TABLE [Vigencia_Campos_SPED] (
+[Registro] varchar(100) NULL,
+[Campo] varchar(100) NULL,
+[Vigencia] varchar(100) NULL,
+[VALOR] decimal(18,4) NULL,
+[Descricao] varchar(255) NULL
+)
+GO
+CREATE TABLE [Visualiza Comissões Pendentes] (
+[Código Vendedor] int NULL,
+[Nome Vendedor] varchar(100) NULL,
+[Total Produtos] decimal(18,4) NULL,
+[Esperado] varchar(100) NULL,
+[Realizado] varchar(100) NULL,
+[Repique] decimal(18,4) NULL,
+[Total] decimal(18,4) NULL,
+[Receber] varchar(100) NULL
+)
+GO
+CREATE TABLE [Visualiza Meio Pagamento] (
+[Data Movimento] datetime NULL,
+[tipo pagamento] int NULL,
+[Valor] decimal(18,4) NULL,
+[Nº Caixa] int NULL,
+[Sangria] decimal(18,4) NULL,
+[Repique] decimal(18,4) NULL,
+[Suprimento] decimal(18,4) NULL,
+[Credito] decimal(18,4) NULL,
+[Loja] int NULL,
+[Cartao] decimal(18,4) NULL,
+[Ticket] decimal(18,4) NULL,
+[COO] int NULL,
+[Tipo] int NULL,
+[CNFM] varchar(100) NULL
+)
+GO
+CREATE TABLE [Visualiza Produtos Vendidos] (
+[Código Produto] float NULL,
+[Nome Produto] varchar(100) NULL,
+[Preço Venda] decimal(18,4) NULL,
+[Tributo] decimal(18,4) NULL,
+[Imposto] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Garçom] varchar(100) NULL,
+[Grupo] varchar(100) NULL,
+[Subgrupo] varchar(100) NULL,
+[Cobrar Serviço] decimal(18,4) NULL,
+[Promotor] varchar(100) NULL,
+[Créditos] decimal(18,4) NULL
+)
+GO
+CREATE TABLE [VISUALIZA PRODUTOS VENDIDOS ESTOQUE] (
+[Loja] int NULL
+)
+GO
+CREATE TABLE [Visualiza Resumo] (
+[Caixa] int NULL,
+[Computador] varchar(100) NULL,
+[Setor] varchar(100) NULL,
+[Faturamento] varchar(100) NULL,
+[Pessoas] int NULL
+)
+GO
+CREATE TABLE [dbo].[ConsultaSQL](
+	[CodigoSQL] [int] IDENTITY(1,1) NOT NULL,
+	[TituloSQL] [nvarchar](100) NOT NULL,
+	[SubTituloSQL] [nvarchar](100) NULL,
+	[ModoExibicaoSQL] [int] NOT NULL,
+	[ConsultaSQL] [text] NOT NULL,
+	[DataAtualizacaoSQL] [smalldatetime] NULL CONSTRAINT [DF_ConsultaSQL_DataAtualizacaoSQL]  DEFAULT (getdate()),
+	[Operador] [nvarchar](100) NULL,
+	[GUID] [nvarchar](100) NULL,
+	[GrupoSQL] [nvarchar](50) NOT NULL,
+	[AjudaSQL] [text] NULL,
+	[SomarSQL] [text] NULL,
+	[MinimoSQL] [text] NULL,
+	[MaximoSQL] [text] NULL,
+	[ContarSQL] [text] NULL,
+	[MediaSQL] [text] NULL,
+	[ColunasAgrupamentoSQL] [text] NULL,
+ CONSTRAINT [PK_ConsultaSQL] PRIMARY KEY CLUSTERED
+	([CodigoSQL] ASC)
+	)
+GO
+CREATE PROCEDURE [dbo].[ConsultaSQL_Carrega_Grade]
+
+AS
+
+Select [CodigoSQL]
+,[TituloSQL]
+,[SubTituloSQL]
+FROM [dbo].[ConsultaSQL]
+GO
+CREATE PROCEDURE [dbo].[ConsultaSQL_Delete_Registro] @nCodigoSQL int
+
+AS
+
+DELETE FROM [dbo].[ConsultaSQL]
+WHERE [CodigoSQL] = @nCodigoSQL
+GO
+CREATE PROCEDURE [dbo].[ConsultaSQL_Filtra_Grade_Numerico]
+ (@cboPesquisa nvarchar(50),
+ @txtBuscaRapida nvarchar(100))
+AS
+
+SELECT *
+FROM [dbo].[ConsultaSQL]
+WHERE CASE
+WHEN @cboPesquisa = 'Código' THEN [CodigoSQL]
+WHEN @cboPesquisa = 'Modo de Exibição' THEN [ModoExibicaoSQL]
+END = @txtBuscaRapida
+ORDER BY [CodigoSQL]
+GO
+CREATE PROCEDURE [dbo].[ConsultaSQL_Filtra_Grade_Texto]
+ (@cboPesquisa nvarchar(50),
+ @txtBuscaRapida nvarchar(100))
+AS
+
+SELECT *
+FROM [dbo].[ConsultaSQL]
+WHERE CASE
+WHEN @cboPesquisa = 'Titulo' THEN [TituloSQL]
+WHEN @cboPesquisa = 'Sub-Titulo' THEN [SubTituloSQL]
+WHEN @cboPesquisa = 'Grupo do Relatório' THEN [GrupoSQL]
+END LIKE @txtBuscaRapida
+ORDER BY [CodigoSQL]
+GO
+CREATE PROCEDURE [dbo].[ConsultaSQL_Inserir_Registro]
+(
+@TituloSQL  nvarchar(100),
+@SubTituloSQL nvarchar(100),
+@ModoExibicaoSQL int,
+@ConsultaSQL text,
+@Operador nvarchar(100),
+@GUID nvarchar(100),
+@GrupoSQL nvarchar(50),
+@AjudaSQL text,
+@SomarSQL text,
+@ContarSQL text,
+@MediaSQL text,
+@MinimoSQL text,
+@MaximoSQL text,
+@ColunasAgrupamentoSQL text
+
+)
+AS
+
+INSERT INTO [dbo].[ConsultaSQL]
+([TituloSQL],
+[SubTituloSQL],
+[ModoExibicaoSQL],
+[ConsultaSQL],
+[Operador],
+[GUID],
+[GrupoSQL],
+[AjudaSQL],
+[SomarSQL],
+[ContarSQL],
+[MediaSQL],
+[MinimoSQL],
+[MaximoSQL],
+[ColunasAgrupamentoSql]
+)
+VALUES
+(
+@TituloSQL,
+@SubTituloSQL,
+@ModoExibicaoSQL,
+@ConsultaSQL,
+@Operador,
+@GUID,
+@GrupoSQL,
+@AjudaSQL,
+@SomarSQL,
+@ContarSQL,
+@MediaSQL,
+@MinimoSQL,
+@MaximoSQL,
+@ColunasAgrupamentoSQL
+)
+
+GO
+CREATE PROCEDURE [dbo].[ConsultaSQL_Seleciona_Registro] @CodigoSQL int
+
+AS
+
+Select *
+FROM [dbo].[ConsultaSQL]
+WHERE  [CodigoSQL] = @CodigoSQL
+GO
+CREATE PROCEDURE [dbo].[ConsultaSQL_Seleciona_Registro_GUID] @GUID nvarchar(100)
+
+AS
+
+Select *
+FROM [dbo].[ConsultaSQL]
+WHERE  [GUID] = @GUID
+GO
+CREATE PROCEDURE [dbo].[ConsultaSQL_Seleciona_Todos_Registros]
+
+AS
+
+Select *
+FROM [dbo].[ConsultaSQL]
+GO
+CREATE PROCEDURE [dbo].[ConsultaSQL_Update_Registro]
+
+(
+@CodigoSQL int,
+@TituloSQL  nvarchar(100),
+@SubTituloSQL nvarchar(100),
+@ModoExibicaoSQL int,
+@ConsultaSQL text,
+@Operador nvarchar(100),
+@GrupoSQL nvarchar(50),
+@AjudaSQL text,
+@SomarSQL text,
+@ContarSQL text,
+@MediaSQL text,
+@MinimoSQL text,
+@MaximoSQL text,
+@ColunasAgrupamentoSQL text
+)
+AS
+
+
+            UPDATE [dbo].[ConsultaSQL]
+SET [TituloSQL] = @TituloSQL
+,[SubTituloSQL] = @SubTituloSQL
+,[ModoExibicaoSQL] = convert(varchar(1000),@ModoExibicaoSQL)
+,[ConsultaSQL] = @ConsultaSQL
+,[DataAtualizacaoSQL] = getdate()
+,[Operador] =  @Operador
+,[GrupoSQL] =  @GrupoSQL
+,[AjudaSQL] =  @AjudaSQL
+,[SomarSQL] =  @SomarSQL
+,[ContarSQL] = @ContarSQL
+,[MediaSQL] =  @MediaSQL
+,[MinimoSQL] = @MinimoSQL
+,[MaximoSQL] = @MaximoSQL
+,[ColunasAgrupamentoSQL] = @ColunasAgrupamentoSQL
+
+            WHERE
+[CodigoSQL] = convert(varchar(1000),@CodigoSQL)
+
+GO
+CREATE PROCEDURE [Abertura_Caixa_Inserir]
+@p1 varchar(255) = NULL,
+@Saldo decimal(18,4) = NULL,
+@Troco decimal(18,4) = NULL,
+@Operador varchar(255) = NULL,
+@Periodo decimal(18,4) = NULL,
+@Nº_Caixa int = NULL,
+@NomePC varchar(255) = NULL
+AS
+INSERT INTO [Abertura Caixa] ([Troco], [Nº Caixa]) VALUES (@Troco, @Nº_Caixa)
+GO
+CREATE PROCEDURE [Abertura_Caixa_Seleciona_Saldo]
+@CaixaNumero decimal(18,4) = NULL
+AS
+SELECT * FROM [Abertura Caixa]
+GO
+CREATE PROCEDURE [Adicional_Insert]
+@p1 varchar(255) = NULL,
+@Codigo_Especial int = NULL,
+@Loja int = NULL,
+@Operador varchar(255) = NULL,
+@Atualiza_Data datetime = NULL
+AS
+INSERT INTO [Adicional] ([Codigo Especial], [Loja], [Operador], [Atualiza Data]) VALUES (@Codigo_Especial, @Loja, @Operador, @Atualiza_Data)
+GO
+CREATE PROCEDURE [Adicional_Select]
+@Codigo_Composto int = NULL,
+@Config_Loja int = NULL
+AS
+SELECT * FROM [Adicional] WHERE (@Codigo_Composto IS NULL OR [Codigo Composto] = @Codigo_Composto)
+GO
+CREATE PROCEDURE [Area_Loja_Carrega_Grade]
+AS
+SELECT * FROM [Area_Loja]
+GO
+CREATE PROCEDURE [Area_Loja_Deleta_Registro]
+@Codigo int = NULL
+AS
+DELETE FROM [Area_Loja] WHERE [Codigo] = @Codigo
+GO
+CREATE PROCEDURE [Area_Loja_Filtra_Grade]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Area_Loja]
+GO
+CREATE PROCEDURE [Area_Loja_Seleciona_Loja]
+AS
+SELECT * FROM [Area_Loja]
+GO
+CREATE PROCEDURE [Area_Loja_Seleciona_NOME]
+AS
+SELECT * FROM [Area_Loja]
+GO
+CREATE PROCEDURE [Area_Loja_Seleciona_Registro]
+@Codigo int = NULL
+AS
+SELECT * FROM [Area_Loja] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+GO
+CREATE PROCEDURE [Bairros_Carrega_Grade]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Bairros]
+GO
+CREATE PROCEDURE [Bairros_Delete_Registro]
+@Código_Bairro int = NULL
+AS
+DELETE FROM [Bairros] WHERE [Código Bairro] = @Código_Bairro
+GO
+CREATE PROCEDURE [Bairros_Filtra_Grade_Numerico]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL
+AS
+SELECT * FROM [Bairros]
+GO
+CREATE PROCEDURE [Bairros_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@Codigo varchar(255) = NULL
+AS
+SELECT * FROM [Bairros]
+GO
+CREATE PROCEDURE [Bairros_Seleciona_Lojas]
+AS
+SELECT * FROM [Bairros]
+GO
+CREATE PROCEDURE [Bairros_Seleciona_Registro]
+@Codigo decimal(18,4) = NULL
+AS
+SELECT * FROM [Bairros]
+GO
+CREATE PROCEDURE [Bairros_Seleciona_Registro_GUID]
+@Codigo varchar(255) = NULL
+AS
+SELECT * FROM [Bairros]
+GO
+CREATE PROCEDURE [BAIXA_ESTOQUE_COMODATO]
+@p1 varchar(255) = NULL,
+@Código_Loja int = NULL,
+@SeqItemPedido varchar(255) = NULL
+AS
+SELECT * FROM [Estoque] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [Baixa_Estoque_Seleciona_Produtos_Agrupados]
+AS
+SELECT * FROM [Estoque]
+GO
+CREATE PROCEDURE [Baixa_Estoque_True_Agrupados]
+@Comando varchar(255) = NULL,
+@Terminal int = NULL,
+@Impressão varchar(255) = NULL
+AS
+SELECT * FROM [Estoque]
+GO
+CREATE PROCEDURE [Balcao_Pendente_Carrega_Grade]
+@Then varchar(255) = NULL
+AS
+SELECT * FROM [Balcao Pendente]
+GO
+CREATE PROCEDURE [Balcao_Pendente_Carrega_Grade_Produtos]
+@arz_Numero_Cupom decimal(18,4) = NULL
+AS
+SELECT * FROM [Balcao Pendente]
+GO
+CREATE PROCEDURE [Balcao_Pendente_Filtra_Grade]
+@Tipo_Busca varchar(255) = NULL,
+@Busca_Input varchar(255) = NULL,
+@TipoBusca bit = NULL
+AS
+SELECT * FROM [Balcao Pendente]
+GO
+CREATE PROCEDURE [Balcao_Pendente_Seleciona_Produtos]
+@Cupom_Tela_Balcao decimal(18,4) = NULL
+AS
+SELECT * FROM [Balcao Pendente]
+GO
+CREATE PROCEDURE [Cadastro_Portaria_Gerar_Cartao]
+@p1 varchar(255) = NULL,
+@Cartao decimal(18,4) = NULL,
+@Nome varchar(255) = NULL,
+@Nascimento datetime = NULL,
+@Homem bit = NULL,
+@Limite decimal(18,4) = NULL,
+@Cliente varchar(255) = NULL,
+@VIP bit = NULL,
+@Consumacao bit = NULL,
+@Cons_Homem decimal(18,4) = NULL,
+@Cons_Mulher decimal(18,4) = NULL,
+@Liberado bit = NULL,
+@Telefone varchar(255) = NULL,
+@p14 bit = NULL,
+@DDD varchar(255) = NULL,
+@p16 datetime = NULL,
+@Operador varchar(255) = NULL,
+@Terminal_Numero varchar(255) = NULL,
+@Consumacao1 decimal(18,4) = NULL,
+@Lj_Cliente decimal(18,4) = NULL,
+@Pre_Pago bit = NULL,
+@Maior18 bit = NULL
+AS
+SELECT * FROM [Cadastro Portaria]
+GO
+CREATE PROCEDURE [Cadastro_Portaria_Inserir_Cliente]
+@p1 varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@Formata_Texto_Dados_Minusculo varchar(255) = NULL,
+@RG varchar(255) = NULL,
+@Data_Nascimento datetime = NULL,
+@Mala_Direta bit = NULL,
+@Homem bit = NULL,
+@Loja int = NULL,
+@p11 datetime = NULL,
+@p12 decimal(18,4) = NULL,
+@Gid int = NULL,
+@p14 bit = NULL
+AS
+INSERT INTO [Cadastro Portaria] ([Operador], [DDD], [Telefone], [Formata Texto Dados Minusculo], [RG], [Data Nascimento], [Mala Direta], [Homem], [Loja], [Gid]) VALUES (@Operador, @DDD, @Telefone, @Formata_Texto_Dados_Minusculo, @RG, @Data_Nascimento, @Mala_Direta, @Homem, @Loja, @Gid)
+GO
+CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Cliente]
+@p1 varchar(255) = NULL,
+@Texto_Busca varchar(255) = NULL,
+@item_Busca_Loja int = NULL
+AS
+SELECT * FROM [Cadastro Portaria]
+GO
+CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Infos_Cartao]
+AS
+SELECT * FROM [Cadastro Portaria]
+GO
+CREATE PROCEDURE [Cadastro_Portaria_Update_Cliente]
+@p1 varchar(255) = NULL,
+@p2 datetime = NULL,
+@Operador varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@Formata_Texto_Dados_Minusculo varchar(255) = NULL,
+@RG varchar(255) = NULL,
+@Data_Nascimento datetime = NULL,
+@p9 datetime = NULL,
+@p10 decimal(18,4) = NULL,
+@Codigo float = NULL,
+@Loja int = NULL,
+@Novo bit = NULL
+AS
+UPDATE [Cadastro Portaria] SET [Operador] = @Operador, [DDD] = @DDD, [Telefone] = @Telefone, [Formata Texto Dados Minusculo] = @Formata_Texto_Dados_Minusculo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Novo] = @Novo WHERE [Codigo] = @Codigo AND [Loja] = @Loja
+GO
+CREATE PROCEDURE [Cadastro_Portaria_Verifica_Fidelidade]
+AS
+SELECT * FROM [Cadastro Portaria]
+GO
+CREATE PROCEDURE [Cadastro_Portaria_Verifica_RG]
+AS
+SELECT * FROM [Cadastro Portaria]
+GO
+CREATE PROCEDURE [Cadastro_Ruas_Carrega_Grade]
+AS
+SELECT * FROM [Cadastro Ruas]
+GO
+CREATE PROCEDURE [Cadastro_Ruas_Deleta_Registro]
+AS
+DELETE FROM [Cadastro Ruas]
+GO
+CREATE PROCEDURE [Cadastro_Ruas_Filtra_Grade_Numero]
+@c_Box_Pesquisa varchar(255) = NULL,
+@Busca_Rapida decimal(18,4) = NULL
+AS
+SELECT * FROM [Cadastro Ruas]
+GO
+CREATE PROCEDURE [Cadastro_Ruas_Filtra_Grade_Texto]
+@c_Box_Pesquisa varchar(255) = NULL,
+@Busca_Rapida decimal(18,4) = NULL
+AS
+SELECT * FROM [Cadastro Ruas]
+GO
+CREATE PROCEDURE [Cadastro_Ruas_Inserir_Registro]
+@RD_ColReg varchar(255) = NULL,
+@C_Texto varchar(255) = NULL,
+@C_Texto2 varchar(255) = NULL,
+@C_Texto3 varchar(255) = NULL,
+@C_Texto4 varchar(255) = NULL,
+@C_Texto5 varchar(255) = NULL,
+@RD_ColReg2 varchar(255) = NULL,
+@C_Texto6 varchar(255) = NULL,
+@Config_Usuario_Nome varchar(255) = NULL,
+@p10 bit = NULL,
+@p11 bit = NULL,
+@null varchar(255) = NULL,
+@null2 varchar(255) = NULL
+AS
+INSERT INTO [Cadastro Ruas] ([RD ColReg], [C Texto], [Config Usuario Nome], [null]) VALUES (@RD_ColReg, @C_Texto, @Config_Usuario_Nome, @null)
+GO
+CREATE PROCEDURE [Cadastro_Ruas_Seleciona_Registro]
+@Codigo float = NULL
+AS
+SELECT * FROM [Cadastro Ruas] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+GO
+CREATE PROCEDURE [Caixa_XML_Enviado_Insert]
+@p1 varchar(255) = NULL,
+@Weekly decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+INSERT INTO [Caixa XML Enviado] ([Weekly], [Loja]) VALUES (@Weekly, @Loja)
+GO
+CREATE PROCEDURE [CaixasemUso_Select]
+@p1 varchar(255) = NULL
+AS
+SELECT * FROM [Caixas em Uso]
+GO
+CREATE PROCEDURE [Carrega_CFOP]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [CFOP]
+GO
+CREATE PROCEDURE [Cartoes_Credito_Carrega_Grade]
+AS
+SELECT * FROM [Cartões Crédito]
+GO
+CREATE PROCEDURE [Cartoes_Credito_Delete_Registro]
+@Código_Cartão decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+DELETE FROM [Cartões Crédito] WHERE [Código Cartão] = @Código_Cartão AND [Loja] = @Loja
+GO
+CREATE PROCEDURE [Cartoes_Credito_Filtra_Grade_Numerico]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Cartões Crédito] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Cartoes_Credito_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Cartões Crédito] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Cartoes_Credito_Seleciona_Registro]
+@Codigo float = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Cartões Crédito] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Cartoes_Credito_Seleciona_Registro_GUID]
+@Codigo float = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Cartões Crédito] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Cartoes_Credito_Update_Registro]
+@p1 varchar(255) = NULL,
+@p2 datetime = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@NDias decimal(18,4) = NULL,
+@DescontoOperadora decimal(18,4) = NULL,
+@DataBaseada bit = NULL,
+@Código_Cartão decimal(18,4) = NULL,
+@Loja int = NULL,
+@tipo_cartão varchar(255) = NULL
+AS
+UPDATE [Cartões Crédito] SET [tipo cartão] = @tipo_cartão WHERE [Código Cartão] = @Código_Cartão AND [Loja] = @Loja
+GO
+CREATE PROCEDURE [Cartoes_Gerados_Seleciona]
+AS
+SELECT * FROM [Cartoes Gerados]
+GO
+CREATE PROCEDURE [Cartoes_Pagos_Deletar]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+DELETE FROM [Cartões Pagos] WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [Cartoes_Pagos_Inserir]
+@p1 varchar(255) = NULL,
+@Caixa decimal(18,4) = NULL,
+@Cupom decimal(18,4) = NULL,
+@NomeCliente varchar(255) = NULL,
+@RG varchar(255) = NULL,
+@DataHora datetime = NULL,
+@Homem2 bit = NULL,
+@Homem decimal(18,4) = NULL,
+@Valor_Consumação decimal(18,4) = NULL,
+@Data_Caixa datetime = NULL,
+@Loja int = NULL,
+@Telefone varchar(255) = NULL,
+@Período varchar(255) = NULL,
+@guidVendaGravar varchar(255) = NULL
+AS
+INSERT INTO [Cartões Pagos] ([Homem], [Valor Consumação], [Data Caixa], [Loja], [Período]) VALUES (@Homem, @Valor_Consumação, @Data_Caixa, @Loja, @Período)
+GO
+CREATE PROCEDURE [CEP_Busca_Index]
+AS
+SELECT * FROM [cep]
+GO
+CREATE PROCEDURE [CEPBusca]
+@nomeProc varchar(255) = NULL
+AS
+SELECT * FROM [cep]
+GO
+CREATE PROCEDURE [CFOP_Carrega_Grade]
+AS
+SELECT * FROM [CFOP]
+GO
+CREATE PROCEDURE [CFOP_Filtra_Grade]
+@cBoxPesquisa varchar(255) = NULL,
+@SQLChamaProcedure varchar(255) = NULL
+AS
+SELECT * FROM [CFOP]
+GO
+CREATE PROCEDURE [CFOP_Seleciona_Registro]
+@Codigo varchar(255) = NULL
+AS
+SELECT * FROM [CFOP]
+GO
+CREATE PROCEDURE [CFOPInterestadual_Carrega_Grade]
+AS
+SELECT * FROM [CFOP]
+GO
+CREATE PROCEDURE [CFOPInterestadual_Filtra_Grade]
+@p1 decimal(18,4) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [CFOP]
+GO
+CREATE PROCEDURE [Clientes_Carrega_Bairro]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Clientes]
+GO
+CREATE PROCEDURE [Clientes_Carrega_Grade]
+@LojaPesquisa decimal(18,4) = NULL,
+@ConfigUsuarioCodigo varchar(255) = NULL,
+@x01ListaLojas varchar(255) = NULL
+AS
+SELECT * FROM [Clientes]
+GO
+CREATE PROCEDURE [Clientes_Carrega_Tipo]
+@Loja int = NULL
+AS
+SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Clientes_Carrega_Tipo_Rua]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Clientes]
+GO
+CREATE PROCEDURE [Clientes_Delete_Registro]
+@p1 varchar(255) = NULL,
+@Loja int = NULL,
+@Deletado decimal(18,4) = NULL,
+@DataDel datetime = NULL,
+@OperadorDel varchar(255) = NULL
+AS
+DELETE FROM [Clientes] WHERE [Loja] = @Loja AND [Deletado] = @Deletado
+GO
+CREATE PROCEDURE [Clientes_Destinatario_Carrega_Grade]
+@criterio_1 varchar(255) = NULL,
+@BuscaRapida_2 varchar(255) = NULL,
+@Loja_3 int = NULL
+AS
+SELECT * FROM [Clientes] WHERE (@Loja_3 IS NULL OR [Loja] = @Loja_3)
+GO
+CREATE PROCEDURE [Clientes_Endereco_Consulta]
+@CodigoLojaCliente decimal(18,4) = NULL,
+@Código_Cliente int = NULL
+AS
+SELECT * FROM [Clientes] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente)
+GO
+CREATE PROCEDURE [Clientes_Filtra_Grade_Codigo]
+@SQL_CodigoCliente varchar(255) = NULL,
+@Cliente varchar(255) = NULL,
+@Loja int = NULL,
+@ConfigLoja decimal(18,4) = NULL,
+@ConfigUsuarioCodigo varchar(255) = NULL
+AS
+SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Clientes_Filtra_Grade_Data]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@LojaPesquisa decimal(18,4) = NULL
+AS
+SELECT * FROM [Clientes]
+GO
+CREATE PROCEDURE [Clientes_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@LojaPesquisa decimal(18,4) = NULL,
+@ConfigUsuarioCodigo varchar(255) = NULL
+AS
+SELECT * FROM [Clientes]
+GO
+CREATE PROCEDURE [Clientes_Inserir_Registro]
+@Nome_Cliente_1 varchar(255) = NULL,
+@Operador_2 varchar(255) = NULL,
+@Endereco_3 varchar(255) = NULL,
+@Bairro_4 varchar(255) = NULL,
+@Cidade_5 varchar(255) = NULL,
+@Estado_6 varchar(255) = NULL,
+@CEP_7 varchar(255) = NULL,
+@DDD_8 varchar(255) = NULL,
+@Telefone_9 varchar(255) = NULL,
+@Fax_10 varchar(255) = NULL,
+@Email_11 varchar(255) = NULL,
+@RG_12 varchar(255) = NULL,
+@CPF_13 varchar(255) = NULL,
+@Cartao_Credito_14 decimal(18,4) = NULL,
+@Nº_Cartao_15 varchar(255) = NULL,
+@Cheque_Sem_Fundo_16 varchar(255) = NULL,
+@Data_Nascimento_17 datetime = NULL,
+@Tipo_18 int = NULL,
+@Mala_Direta_19 varchar(255) = NULL,
+@Observacao_20 varchar(255) = NULL,
+@Fidelidade_21 varchar(255) = NULL,
+@Homem_22 bit = NULL,
+@Nao_Aceitar_Pendura_23 varchar(255) = NULL,
+@Taxa_Entraga_24 decimal(18,4) = NULL,
+@www_25 varchar(255) = NULL,
+@Desconto_26 decimal(18,4) = NULL,
+@Limite_27 varchar(255) = NULL,
+@Loja_28 int = NULL,
+@CGC_29 varchar(255) = NULL,
+@Inscricao_Estadual_30 varchar(255) = NULL,
+@GUID_31 varchar(255) = NULL,
+@Codigo_Externo_32 int = NULL,
+@Observacao_Bloqueia_33 varchar(255) = NULL,
+@Deletado_34 decimal(18,4) = NULL,
+@ClienteEspecial_35 varchar(255) = NULL,
+@TextoSugestao_36 varchar(255) = NULL,
+@Codigo_Seguranca_Cartao_37 varchar(255) = NULL,
+@Validade_Cartao_38 varchar(255) = NULL,
+@Tipo_Midia_39 int = NULL,
+@Tipo_Moradia_40 int = NULL,
+@Contador_CEP_41 int = NULL,
+@Atualizado_42 decimal(18,4) = NULL,
+@Novo_43 decimal(18,4) = NULL,
+@CNPJ_Empresa_44 varchar(255) = NULL,
+@Nome_Empresa_45 varchar(255) = NULL,
+@Código_Setor_Empresa_46 int = NULL,
+@Nome_Setor_Empresa_47 varchar(255) = NULL,
+@Código_Tipo_Funcionário_48 int = NULL,
+@Nome_Tipo_Funcionário_49 varchar(255) = NULL,
+@Codigo_0 int = NULL,
+@Numero_Cracha_50 int = NULL,
+@IBGE_Municipio_51 decimal(18,4) = NULL,
+@IBGE_UF_52 varchar(255) = NULL,
+@Numero_53 int = NULL,
+@Complemento_54 varchar(255) = NULL,
+@CodigoRegiao_55 int = NULL,
+@ContatoComercial_56 varchar(255) = NULL,
+@DDDCelular_57 varchar(255) = NULL,
+@DDDFax_58 varchar(255) = NULL,
+@DDDComercial_59 varchar(255) = NULL,
+@TelefoneComercial_60 varchar(255) = NULL,
+@Emailalternativo_61 varchar(255) = NULL,
+@TipoPessoa_62 int = NULL,
+@TelefoneCelular_63 varchar(255) = NULL
+AS
+INSERT INTO [Clientes] ([Nome Cliente], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDD], [Telefone], [Fax], [Email], [RG], [CPF], [Cartao Credito], [Nº Cartão], [Cheque Sem Fundo], [Data Nascimento], [Tipo], [Mala Direta], [Observação], [Fidelidade], [Homem], [Não aceitar Pendura], [Taxa Entraga], [www], [Desconto], [Limite], [Loja], [CGC], [Inscricao_Estadual], [GUID], [CodigoExterno], [Observacao Bloqueia], [Deletado], [Cliente Especial], [Texto Sugestão], [Código Segurança Cartão], [Validade Cartão], [Tipo Midia], [Tipo Moradia], [Contador CEP], [Atualizado], [Novo], [CNPJ Empresa], [Nome Empresa], [Código Setor Empresa], [Nome Setor Empresa], [Código Tipo Funcionário], [Nome Tipo Funcionário], [Codigo], [Numero Cracha], [IBGE_Municipio], [IBGE UF], [Numero], [Complemento], [Codigo_Regiao], [Contato_Comercial], [DDD_Celular], [DDD_FAX], [DDD_Comercial], [Telefone_comercial], [Email_Alternativo], [Tipo_Pessoa], [Telefone_Celular]) VALUES (@Nome_Cliente_1, @Operador_2, @Endereco_3, @Bairro_4, @Cidade_5, @Estado_6, @CEP_7, @DDD_8, @Telefone_9, @Fax_10, @Email_11, @RG_12, @CPF_13, @Cartao_Credito_14, @Nº_Cartao_15, @Cheque_Sem_Fundo_16, @Data_Nascimento_17, @Tipo_18, @Mala_Direta_19, @Observacao_20, @Fidelidade_21, @Homem_22, @Nao_Aceitar_Pendura_23, @Taxa_Entraga_24, @www_25, @Desconto_26, @Limite_27, @Loja_28, @CGC_29, @Inscricao_Estadual_30, @GUID_31, @Codigo_Externo_32, @Observacao_Bloqueia_33, @Deletado_34, @ClienteEspecial_35, @TextoSugestao_36, @Codigo_Seguranca_Cartao_37, @Validade_Cartao_38, @Tipo_Midia_39, @Tipo_Moradia_40, @Contador_CEP_41, @Atualizado_42, @Novo_43, @CNPJ_Empresa_44, @Nome_Empresa_45, @Código_Setor_Empresa_46, @Nome_Setor_Empresa_47, @Código_Tipo_Funcionário_48, @Nome_Tipo_Funcionário_49, @Codigo_0, @Numero_Cracha_50, @IBGE_Municipio_51, @IBGE_UF_52, @Numero_53, @Complemento_54, @CodigoRegiao_55, @ContatoComercial_56, @DDDCelular_57, @DDDFax_58, @DDDComercial_59, @TelefoneComercial_60, @Emailalternativo_61, @TipoPessoa_62, @TelefoneCelular_63)
+GO
+CREATE PROCEDURE [Clientes_Inserir_Registro_Ferramentas]
+@drSQL2Col varchar(255) = NULL,
+@drSQL2Col2 varchar(255) = NULL,
+@C_Texto varchar(255) = NULL,
+@FERRAMENTAS varchar(255) = NULL,
+@drSQL2Col3 varchar(255) = NULL,
+@drSQL2Col4 varchar(255) = NULL,
+@drSQL2Col5 varchar(255) = NULL,
+@drSQL2Col6 varchar(255) = NULL,
+@C_Texto2 varchar(255) = NULL,
+@C_Texto3 varchar(255) = NULL,
+@Retorno1 varchar(255) = NULL,
+@C_Texto4 varchar(255) = NULL,
+@C_Texto5 varchar(255) = NULL,
+@drSQL2Col7 varchar(255) = NULL,
+@C_Texto6 varchar(255) = NULL,
+@drSQL2Col8 varchar(255) = NULL,
+@C_Texto7 varchar(255) = NULL,
+@drSQL2Col9 varchar(255) = NULL,
+@C_Texto8 varchar(255) = NULL,
+@C_Texto9 varchar(255) = NULL,
+@drSQL2Col10 varchar(255) = NULL,
+@C_Texto10 varchar(255) = NULL,
+@drSQL2Col11 varchar(255) = NULL,
+@C_Texto11 varchar(255) = NULL,
+@drSQL2Col12 varchar(255) = NULL,
+@C_Texto12 varchar(255) = NULL,
+@C_Texto13 varchar(255) = NULL,
+@C_Texto14 varchar(255) = NULL,
+@C_Texto15 varchar(255) = NULL,
+@C_Texto16 varchar(255) = NULL,
+@p31 bit = NULL,
+@p32 varchar(255) = NULL,
+@Retorno12 varchar(255) = NULL,
+@p34 bit = NULL,
+@drSQL2Col13 varchar(255) = NULL,
+@drSQL2Col14 varchar(255) = NULL,
+@drSQL2Col15 varchar(255) = NULL,
+@C_Texto17 varchar(255) = NULL,
+@p39 bit = NULL,
+@p40 bit = NULL,
+@p41 bit = NULL,
+@p42 bit = NULL,
+@p43 bit = NULL,
+@Retorno13 decimal(18,4) = NULL,
+@p45 varchar(255) = NULL,
+@p46 decimal(18,4) = NULL,
+@C_Texto18 varchar(255) = NULL,
+@p48 decimal(18,4) = NULL,
+@p49 decimal(18,4) = NULL,
+@drSQL2Col16 varchar(255) = NULL,
+@Loja int = NULL,
+@drSQL2Col17 varchar(255) = NULL,
+@C_Texto19 varchar(255) = NULL,
+@drSQL2Col18 varchar(255) = NULL,
+@C_Texto20 varchar(255) = NULL,
+@NewGuid varchar(255) = NULL,
+@drSQL2Col19 varchar(255) = NULL,
+@C_Texto21 varchar(255) = NULL,
+@C_Texto22 varchar(255) = NULL,
+@p60 bit = NULL,
+@drSQL2Col20 varchar(255) = NULL,
+@p62 datetime = NULL
+AS
+INSERT INTO [Clientes] ([Loja]) VALUES (@Loja)
+GO
+CREATE PROCEDURE [Clientes_Liquida_Ponto]
+@p1 varchar(255) = NULL,
+@LjCliente decimal(18,4) = NULL,
+@VariavelInputPadrao decimal(18,4) = NULL
+AS
+SELECT * FROM [Clientes]
+GO
+CREATE PROCEDURE [Clientes_Procura_NLojas]
+AS
+SELECT * FROM [Clientes]
+GO
+CREATE PROCEDURE [Clientes_Seleciona_PedidosOnline]
+@CPF varchar(255) = NULL,
+@CNPJ varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@CodigoLoja int = NULL
+AS
+SELECT * FROM [Clientes] WHERE (@CodigoLoja IS NULL OR [Código Loja] = @CodigoLoja)
+GO
+CREATE PROCEDURE [Clientes_Seleciona_Registro]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Clientes_Seleciona_Registro_GUID]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Clientes_Update_Registro]
+@p1 varchar(255) = NULL,
+@p2 datetime = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Endereço varchar(255) = NULL,
+@Bairro varchar(255) = NULL,
+@Cidade varchar(255) = NULL,
+@Estado varchar(255) = NULL,
+@CEP varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@Fax varchar(255) = NULL,
+@Email varchar(255) = NULL,
+@RG varchar(255) = NULL,
+@CPF varchar(255) = NULL,
+@Cartao_Credito decimal(18,4) = NULL,
+@NumeroCartaoCredito varchar(255) = NULL,
+@Cheque_Sem_Fundo varchar(255) = NULL,
+@Data_Nascimento datetime = NULL,
+@TipoCliente int = NULL,
+@Mala_Direta varchar(255) = NULL,
+@Observação varchar(255) = NULL,
+@Fidelidade varchar(255) = NULL,
+@Homem bit = NULL,
+@Não_aceitar_Pendura varchar(255) = NULL,
+@Taxa_Entrega decimal(18,4) = NULL,
+@www varchar(255) = NULL,
+@Desconto decimal(18,4) = NULL,
+@LimitePendura decimal(18,4) = NULL,
+@CNPJ varchar(255) = NULL,
+@IE varchar(255) = NULL,
+@CodigoExterno int = NULL,
+@Código_Cliente int = NULL,
+@Loja int = NULL,
+@Observação_Bloqueio varchar(255) = NULL,
+@Cliente_Especial varchar(255) = NULL,
+@TextoClienteEspecial varchar(255) = NULL,
+@Código_Segurança_Cartão varchar(255) = NULL,
+@Validade_Cartão varchar(255) = NULL,
+@Tipo_Midia int = NULL,
+@Tipo_Moradia int = NULL,
+@Contador_CEP int = NULL,
+@Config_Vendas_Checar_Importacao_Clientes bit = NULL,
+@CNPJ_Empresa varchar(255) = NULL,
+@Nome_Empresa varchar(255) = NULL,
+@Código_Setor_Empresa int = NULL,
+@Nome_Setor_Empresa varchar(255) = NULL,
+@Código_Tipo_Funcionário int = NULL,
+@Nome_Tipo_Funcionário varchar(255) = NULL,
+@Numero_Cracha int = NULL,
+@Cidade2 varchar(255) = NULL,
+@Estado2 varchar(255) = NULL,
+@Numerico varchar(255) = NULL,
+@Complemento varchar(255) = NULL
+AS
+UPDATE [Clientes] SET [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [RG] = @RG, [CPF] = @CPF, [Cartao Credito] = @Cartao_Credito, [Cheque Sem Fundo] = @Cheque_Sem_Fundo, [Data Nascimento] = @Data_Nascimento, [TipoCliente] = @TipoCliente, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [Fidelidade] = @Fidelidade, [Homem] = @Homem, [Não aceitar Pendura] = @Não_aceitar_Pendura, [Taxa Entrega] = @Taxa_Entrega, [www] = @www, [Desconto] = @Desconto, [CNPJ] = @CNPJ, [Observação Bloqueio] = @Observação_Bloqueio, [Cliente Especial] = @Cliente_Especial, [Validade Cartão] = @Validade_Cartão, [Tipo Midia] = @Tipo_Midia, [Tipo Moradia] = @Tipo_Moradia, [CNPJ Empresa] = @CNPJ_Empresa, [Nome Empresa] = @Nome_Empresa, [Nome Setor Empresa] = @Nome_Setor_Empresa, [Nome Tipo Funcionário] = @Nome_Tipo_Funcionário, [Complemento] = @Complemento WHERE [CodigoExterno] = @CodigoExterno AND [Código Cliente] = @Código_Cliente AND [Loja] = @Loja AND [Código Segurança Cartão] = @Código_Segurança_Cartão AND [Contador CEP] = @Contador_CEP AND [Código Setor Empresa] = @Código_Setor_Empresa AND [Código Tipo Funcionário] = @Código_Tipo_Funcionário AND [Numero Cracha] = @Numero_Cracha
+GO
+CREATE PROCEDURE [Clientes_Update_Registro_PedidoOnline]
+@Codigo_Cliente int = NULL,
+@Loja int = NULL,
+@Nome_Cliente varchar(255) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(255) = NULL,
+@Cidade varchar(255) = NULL,
+@Estado varchar(255) = NULL,
+@CEP varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@e_mail varchar(255) = NULL,
+@Taxa_Entrega decimal(18,4) = NULL,
+@Numero_Municipio varchar(255) = NULL,
+@Numero_UF varchar(255) = NULL,
+@Numero int = NULL,
+@Complemento varchar(255) = NULL,
+@TipoMidia int = NULL
+AS
+UPDATE [Clientes] SET [Nome Cliente] = @Nome_Cliente, [Endereço] = @Endereco, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDD] = @DDD, [Telefone] = @Telefone, [Email] = @e_mail, [Taxa Entrega] = @Taxa_Entrega, [Complemento] = @Complemento, [Tipo Midia] = @TipoMidia WHERE [Código Cliente] = @Codigo_Cliente AND [Loja] = @Loja AND [Numero] = @Numero
+GO
+CREATE PROCEDURE [Cofre_Movimento_Delete]
+@Numero_Controle int = NULL,
+@Código_Loja int = NULL
+AS
+DELETE FROM [Movimentação Cofre] WHERE [Numero Controle] = @Numero_Controle AND [Código Loja] = @Código_Loja
+GO
+CREATE PROCEDURE [Cofre_Movimento_Insert]
+@p1 varchar(255) = NULL,
+@OperaçãoData datetime = NULL,
+@Operador varchar(255) = NULL,
+@Campo_1_2 decimal(18,4) = NULL,
+@Campo_1_4 decimal(18,4) = NULL,
+@Campo_1_5 decimal(18,4) = NULL,
+@Campo_1_14 decimal(18,4) = NULL,
+@Campo_1_15 decimal(18,4) = NULL,
+@Campo_1_17 decimal(18,4) = NULL,
+@Campo_1_18 decimal(18,4) = NULL,
+@Campo_2_4 decimal(18,4) = NULL,
+@Campo_2_6 decimal(18,4) = NULL,
+@Campo_3_2 decimal(18,4) = NULL,
+@Campo_3_3 decimal(18,4) = NULL,
+@Campo_3_4 decimal(18,4) = NULL,
+@Campo_3_5 decimal(18,4) = NULL,
+@Campo_3_6 decimal(18,4) = NULL,
+@Campo_3_7 decimal(18,4) = NULL,
+@Campo_3_8 decimal(18,4) = NULL,
+@Campo_3_9 decimal(18,4) = NULL,
+@Campo_3_10 decimal(18,4) = NULL,
+@Campo_3_11 decimal(18,4) = NULL,
+@Campo_4_1 decimal(18,4) = NULL,
+@Campo_4_2 decimal(18,4) = NULL,
+@Campo_4_3 decimal(18,4) = NULL,
+@Campo_4_4 decimal(18,4) = NULL,
+@Campo_4_5 decimal(18,4) = NULL,
+@Campo_4_6 decimal(18,4) = NULL,
+@arzHistorico varchar(255) = NULL,
+@Finalizado bit = NULL,
+@Código_Loja int = NULL,
+@GUID varchar(255) = NULL,
+@arzDeletado bit = NULL
+AS
+INSERT INTO [Movimentação Cofre] ([Finalizado], [Código Loja], [GUID]) VALUES (@Finalizado, @Código_Loja, @GUID)
+GO
+CREATE PROCEDURE [Cofre_Movimento_Select]
+@Data datetime = NULL,
+@SelecaoLojaC decimal(18,4) = NULL,
+@p3 varchar(255) = NULL
+AS
+SELECT * FROM [Movimentação Cofre]
+GO
+CREATE PROCEDURE [Cofre_Movimento_Update]
+@p1 varchar(255) = NULL,
+@OperaçãoData datetime = NULL,
+@Operador varchar(255) = NULL,
+@Campo_1_2 decimal(18,4) = NULL,
+@Campo_1_4 decimal(18,4) = NULL,
+@Campo_1_5 decimal(18,4) = NULL,
+@Campo_1_14 decimal(18,4) = NULL,
+@Campo_1_15 decimal(18,4) = NULL,
+@Campo_1_17 decimal(18,4) = NULL,
+@Campo_1_18 decimal(18,4) = NULL,
+@Campo_2_4 decimal(18,4) = NULL,
+@Campo_2_6 decimal(18,4) = NULL,
+@Campo_3_2 decimal(18,4) = NULL,
+@Campo_3_3 decimal(18,4) = NULL,
+@Campo_3_4 decimal(18,4) = NULL,
+@Campo_3_5 decimal(18,4) = NULL,
+@Campo_3_6 decimal(18,4) = NULL,
+@Campo_3_7 decimal(18,4) = NULL,
+@Campo_3_8 decimal(18,4) = NULL,
+@Campo_3_9 decimal(18,4) = NULL,
+@Campo_3_10 decimal(18,4) = NULL,
+@Campo_3_11 decimal(18,4) = NULL,
+@Campo_4_1 decimal(18,4) = NULL,
+@Campo_4_2 decimal(18,4) = NULL,
+@Campo_4_3 decimal(18,4) = NULL,
+@Campo_4_4 decimal(18,4) = NULL,
+@Campo_4_5 decimal(18,4) = NULL,
+@Campo_4_6 decimal(18,4) = NULL,
+@arzHistorico varchar(255) = NULL,
+@Finalizado bit = NULL,
+@Código_Loja int = NULL,
+@Numero_Controle int = NULL
+AS
+UPDATE [Movimentação Cofre] SET [Finalizado] = @Finalizado WHERE [Código Loja] = @Código_Loja AND [Numero Controle] = @Numero_Controle
+GO
+CREATE PROCEDURE [Coletores_Insert]
+@p1 varchar(255) = NULL,
+@txt decimal(18,4) = NULL,
+@ToLongTimeString varchar(255) = NULL,
+@Coletor varchar(255) = NULL,
+@Loja decimal(18,4) = NULL,
+@GUID varchar(255) = NULL,
+@ToShortDateString datetime = NULL,
+@p8 bit = NULL,
+@p9 bit = NULL
+AS
+INSERT INTO [Coletores] ([Coletor]) VALUES (@Coletor)
+GO
+CREATE PROCEDURE [Coletores_Select]
+@numeroCNPJ decimal(18,4) = NULL,
+@p2 varchar(255) = NULL
+AS
+SELECT * FROM [Coletores]
+GO
+CREATE PROCEDURE [Coletores_Total]
+@Pocket bit = NULL
+AS
+SELECT * FROM [Coletores]
+GO
+CREATE PROCEDURE [ComboProduto_Carrega_Grade]
+AS
+SELECT * FROM [Combo]
+GO
+CREATE PROCEDURE [ComboProduto_Carrega_Grade_ProdutosSubGrupo]
+@p1 varchar(255) = NULL,
+@codigoSubGrupo int = NULL,
+@Código_Loja int = NULL
+AS
+SELECT * FROM [Combo]
+GO
+CREATE PROCEDURE [ComboProduto_Carrega_Grade_SubGrupos]
+@CodigoComboEdicao varchar(255) = NULL
+AS
+SELECT * FROM [Combo]
+GO
+CREATE PROCEDURE [ComboProduto_Copiar_Combo_Lojas]
+@p1 varchar(255) = NULL,
+@Código_Loja int = NULL,
+@dsLojas varchar(255) = NULL
+AS
+SELECT * FROM [Combo] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [ComboProduto_Delete_Registro]
+@codigo float = NULL,
+@Código_Loja int = NULL
+AS
+DELETE FROM [Combo] WHERE [codigo] = @codigo AND [Código Loja] = @Código_Loja
+GO
+CREATE PROCEDURE [ComboProduto_Delete_Subgrupos]
+@codigo float = NULL
+AS
+DELETE FROM [Combo] WHERE [codigo] = @codigo
+GO
+CREATE PROCEDURE [ComboProduto_Filtra_Grade_Codigo]
+@BuscaRapida decimal(18,4) = NULL,
+@Código_Loja int = NULL
+AS
+SELECT * FROM [Combo]
+GO
+CREATE PROCEDURE [ComboProduto_Filtra_Grade_Descricao]
+@BuscaRapida varchar(255) = NULL,
+@Código_Loja int = NULL
+AS
+SELECT * FROM [Combo]
+GO
+CREATE PROCEDURE [ComboProduto_Inserir_Registro]
+@p1 varchar(255) = NULL,
+@Descricao varchar(255) = NULL,
+@ValorDesconto decimal(18,4) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL
+AS
+INSERT INTO [Combo] ([Descricao], [ValorDesconto]) VALUES (@Descricao, @ValorDesconto)
+GO
+CREATE PROCEDURE [ComboProduto_Inserir_Subgrupo]
+@p1 varchar(255) = NULL,
+@codigoSubGrupo int = NULL,
+@Código_Loja int = NULL,
+@QuantidadeItens decimal(18,4) = NULL
+AS
+INSERT INTO [Combo] ([codigoSubGrupo], [Código Loja], [QuantidadeItens]) VALUES (@codigoSubGrupo, @Código_Loja, @QuantidadeItens)
+GO
+CREATE PROCEDURE [ComboProduto_Inserir_Subgrupo_produto]
+@p1 varchar(255) = NULL,
+@codigoSubGrupo int = NULL
+AS
+INSERT INTO [Combo] ([codigoSubGrupo]) VALUES (@codigoSubGrupo)
+GO
+CREATE PROCEDURE [ComboProduto_Seleciona_Codigo_Subgrupo]
+@codigoSubGrupo int = NULL
+AS
+SELECT * FROM [Combo] WHERE (@codigoSubGrupo IS NULL OR [codigoSubGrupo] = @codigoSubGrupo)
+GO
+CREATE PROCEDURE [ComboProduto_Seleciona_Registro]
+@CodigoComboEdicao varchar(255) = NULL,
+@Código_Loja int = NULL
+AS
+SELECT * FROM [Combo] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [ComboProduto_Update_Registro]
+@p1 varchar(255) = NULL,
+@Código_Loja int = NULL,
+@Descricao varchar(255) = NULL,
+@ValorDesconto decimal(18,4) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL
+AS
+UPDATE [Combo] SET [Descricao] = @Descricao, [ValorDesconto] = @ValorDesconto WHERE [Código Loja] = @Código_Loja
+GO
+CREATE PROCEDURE [ComissoesLocal_Insert]
+@p1 varchar(255) = NULL,
+@DayHour datetime = NULL,
+@Nº_Cupom int = NULL,
+@Valor decimal(18,4) = NULL,
+@ConfigAgenteNome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@ConfigPeriodo decimal(18,4) = NULL,
+@Repique decimal(18,4) = NULL,
+@ConfigLoja decimal(18,4) = NULL,
+@IsEntrega bit = NULL,
+@IsRetirada bit = NULL,
+@CaixaNumero decimal(18,4) = NULL,
+@ConfigDataCaixa datetime = NULL,
+@p14 bit = NULL,
+@Valor2 decimal(18,4) = NULL,
+@p16 bit = NULL,
+@TempoPrevisto decimal(18,4) = NULL,
+@TempoEntrega decimal(18,4) = NULL,
+@TempoRetirada decimal(18,4) = NULL,
+@TempoSaida decimal(18,4) = NULL,
+@bRetirouNoBalcao bit = NULL,
+@LojaCliente decimal(18,4) = NULL,
+@CodigoCliente decimal(18,4) = NULL,
+@expLive bit = NULL,
+@guidNFE varchar(255) = NULL,
+@NULL varchar(255) = NULL,
+@guidVendaGravar varchar(255) = NULL,
+@p28 bit = NULL,
+@p29 bit = NULL,
+@p30 bit = NULL,
+@p31 bit = NULL
+AS
+INSERT INTO [Comissões Local] ([Nº Cupom], [Valor], [Repique]) VALUES (@Nº_Cupom, @Valor, @Repique)
+GO
+CREATE PROCEDURE [ComissoesSelecionaListaAtendentesPercentual]
+@p1 varchar(255) = NULL
+AS
+SELECT * FROM [Comissões]
+GO
+CREATE PROCEDURE [Composicao_Select]
+@Código_Composto int = NULL,
+@LOJA int = NULL
+AS
+SELECT * FROM [Composições] WHERE (@Código_Composto IS NULL OR [Código Composto] = @Código_Composto) AND (@LOJA IS NULL OR [LOJA] = @LOJA)
+GO
+CREATE PROCEDURE [Composicoes_Almoxarifado_Limpa]
+AS
+DELETE FROM [Composições]
+GO
+CREATE PROCEDURE [Composicoes_Almoxarifado_Select]
+@Código_Produto float = NULL,
+@QuantidadeSaida decimal(18,4) = NULL
+AS
+SELECT * FROM [Composições] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto)
+GO
+CREATE PROCEDURE [Composicoes_Insert]
+@p1 varchar(255) = NULL,
+@STR varchar(255) = NULL,
+@STR2 varchar(255) = NULL,
+@STR3 varchar(255) = NULL,
+@STR4 varchar(255) = NULL,
+@STR5 varchar(255) = NULL,
+@Exibir_Venda bit = NULL
+AS
+INSERT INTO [Composições] ([Exibir Venda]) VALUES (@Exibir_Venda)
+GO
+CREATE PROCEDURE [Conciliacao_Inserir_Recebimentos]
+@p1 varchar(255) = NULL,
+@Nº_Caixa int = NULL,
+@Caixa decimal(18,4) = NULL,
+@Nº_Fechamento int = NULL,
+@Operador varchar(255) = NULL,
+@Tipo_Pagamento varchar(255) = NULL,
+@Lote varchar(255) = NULL,
+@Valor decimal(18,4) = NULL,
+@ContaDeposito decimal(18,4) = NULL,
+@ValidaFimSemana datetime = NULL,
+@Vencimento datetime = NULL,
+@Valor2 decimal(18,4) = NULL,
+@p13 decimal(18,4) = NULL,
+@FormataPreco decimal(18,4) = NULL,
+@ERCENTUAL decimal(18,4) = NULL,
+@p16 bit = NULL,
+@p17 bit = NULL,
+@Cartao bit = NULL,
+@Ticket bit = NULL,
+@Caixa2 datetime = NULL,
+@Período varchar(255) = NULL,
+@Plano1 varchar(255) = NULL,
+@Plano2 varchar(255) = NULL,
+@Controle int = NULL,
+@NumeroDocumentoDebitoAutomatico decimal(18,4) = NULL
+AS
+INSERT INTO [Conciliação de Caixa] ([Nº Caixa], [Nº Fechamento], [Tipo Pagamento], [Período]) VALUES (@Nº_Caixa, @Nº_Fechamento, @Tipo_Pagamento, @Período)
+GO
+CREATE PROCEDURE [Conciliacao_Pendentes_Carrega_Grade]
+AS
+SELECT * FROM [Conciliação de Caixa]
+GO
+CREATE PROCEDURE [Conciliacao_Seleciona_Data_Vcto]
+@p1 varchar(255) = NULL,
+@Cartao bit = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Conciliação de Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [CONFIG_PEDIDO_VENDA_Select]
+AS
+SELECT * FROM [CONFIG_PEDIDO_VENDA]
+GO
+CREATE PROCEDURE [Configuracao_Caixa_Update]
+@p1 varchar(255) = NULL,
+@Caixa_Manter_Vendas_Local varchar(255) = NULL,
+@Caixa_Baixar_Estoque_Local varchar(255) = NULL,
+@Caixa_FTP varchar(255) = NULL,
+@Caixa_Arquivo varchar(255) = NULL,
+@Caixa_Imprimir_Conciliacao varchar(255) = NULL,
+@Caixa_Imprimir_Zera_Caixa varchar(255) = NULL,
+@Caixa_Nao_Visualizar_Fechamento varchar(255) = NULL,
+@Caixa_Imprimir_Fechamento_Reduzido varchar(255) = NULL,
+@Caixa_Atualizar_Preco_Compra_Central varchar(255) = NULL,
+@Caixa_Controle_Envio_Fechamento_Franquia varchar(255) = NULL,
+@Caixa_N_Fechamentos_Pendentes_Permitidos varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Sangria varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Assinada varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Cortesia varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Contas_Canceladas varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Produtos_Cancelados varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Produtos_Vendidos varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Creditos varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Cupons_Recebidos varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Contas_Reimpressas varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Ticket_Medio varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Venda_Hora datetime = NULL,
+@Caixa_Copia_2_FTP varchar(255) = NULL,
+@Caixa_Copia_3_FTP varchar(255) = NULL,
+@Caixa_Subdiretorio_FTP varchar(255) = NULL,
+@Caixa_Copia_Subdiretorio_2_FTP varchar(255) = NULL,
+@Caixa_Copia_Subdiretorio_3_FTP varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Produtos_Vendidos_Codigo varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Venda_Fornecedor varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Venda_Setor varchar(255) = NULL,
+@Caixa_Imprimir_Detalhes_Comissoes varchar(255) = NULL,
+@Caixa_Zera_Cupom varchar(255) = NULL,
+@ReclassProd varchar(255) = NULL,
+@Caixa_N_Fechamentos_Pendentes_Permitidos2 varchar(255) = NULL,
+@p36 varchar(255) = NULL,
+@FechamentoCaixaDia varchar(255) = NULL,
+@p38 varchar(255) = NULL,
+@Caixa_N_Maxima_Pendencia varchar(255) = NULL,
+@p40 varchar(255) = NULL,
+@p41 decimal(18,4) = NULL,
+@p42 decimal(18,4) = NULL,
+@GerarArquivoFechamentoMDB bit = NULL
+AS
+UPDATE [Configurações Fechamento Caixa] SET [GerarArquivoFechamentoMDB] = @GerarArquivoFechamentoMDB
+GO
+CREATE PROCEDURE [Configuracao_Cartao_Update]
+@p1 varchar(255) = NULL,
+@Cartao_Consumacao_Homem varchar(255) = NULL,
+@Cartao_Consumacao_Mulher varchar(255) = NULL,
+@Cartao_Limite varchar(255) = NULL,
+@Cartao_Valor_Limite varchar(255) = NULL,
+@p6 decimal(18,4) = NULL,
+@Cartao_Cadastro_Portaria varchar(255) = NULL,
+@Cartao_Necessario_Gerar_Cartoes varchar(255) = NULL,
+@Cartao_Ingresso_Obrigatorio_Portaria varchar(255) = NULL,
+@Cartao_Gerar_Cartoes_Automatico varchar(255) = NULL,
+@Cartao_Validar_Cartao_Micro_Terminal varchar(255) = NULL,
+@Cartao_Nomes_Recebimento varchar(255) = NULL,
+@Cartao_Bloquear_Apos_Venda varchar(255) = NULL,
+@Cartao_Cadastrar_Clientes_Mala_Direta varchar(255) = NULL,
+@Cartao_NaoCobrar_Servico_Abaixo_DaConsumacao varchar(255) = NULL,
+@Cartao_NaoExibir_Total varchar(255) = NULL,
+@Cartao_Entrar_NoMapa_Sem_Perguntar varchar(255) = NULL,
+@Cartao_Entregar_NaMesa varchar(255) = NULL,
+@Cartao_Happy_Hour_Inicio varchar(255) = NULL,
+@Cartao_Happy_Hour_Fim varchar(255) = NULL,
+@Cartao_Numeracao_Inicial varchar(255) = NULL,
+@Cartao_Numeracao_Final varchar(255) = NULL,
+@Cartao_Consumacao_Individual varchar(255) = NULL,
+@Cartao_Foto_Portaria varchar(255) = NULL,
+@Cartao_Enter_Para_Agrupamento varchar(255) = NULL,
+@Cartao_Imprimir_FreePass varchar(255) = NULL,
+@Cartao_Palavra_Chave_FrePass varchar(255) = NULL,
+@Cartao_RG_Obrigatorio varchar(255) = NULL,
+@Cartao_Cobrar_Servico_Sobre_Consumacao varchar(255) = NULL,
+@Cartao_Imprimir_Nome_Cliente_Ponto_Producao varchar(255) = NULL,
+@Cartão_Pré_Pago varchar(255) = NULL,
+@Cartao_Limpar_Cadastro_Portaria_Abatimento_Pre_Pago varchar(255) = NULL,
+@Cartao_Imprimir_Conferencia_Recebimento_Pre_Pago varchar(255) = NULL,
+@Cartao_Busca_Telefone_Portaria varchar(255) = NULL,
+@Cartao_Ticket_1_a_1 varchar(255) = NULL,
+@Cartao_Happy_Hour_Habilitado varchar(255) = NULL,
+@Cartao_Controle_Menor_Idade varchar(255) = NULL
+AS
+UPDATE [Configurações Cartão] SET [Cartão Pré Pago] = @Cartão_Pré_Pago
+GO
+CREATE PROCEDURE [Configuracao_Contas_Update]
+@p1 varchar(255) = NULL,
+@Conta_Receber_Sem_Imprimir_Produtos varchar(255) = NULL,
+@Conta_Receber_Sem_Impressao_DeConferencia varchar(255) = NULL,
+@Conta_Frase_Servico_NaoObrigatoria varchar(255) = NULL,
+@Conta_Imprimir_Produtos_Preco_Zero varchar(255) = NULL,
+@Conta_Exibir_Fracoes_Conta varchar(255) = NULL,
+@Conta_Fechar_Para_Operador varchar(255) = NULL,
+@Conta_Exibir_Todos_Atendentes_NaConta varchar(255) = NULL,
+@Conta_Senha_Para_Fechar_F6 varchar(255) = NULL,
+@Conta_Imprimir_Tempo_Permanencia varchar(255) = NULL,
+@Conta_Exibir_Msg_Troco varchar(255) = NULL,
+@Conta_Imprimir_Via_Cliente_Conta_Assinada varchar(255) = NULL,
+@Conta_Pedir_Dados_Cheque varchar(255) = NULL,
+@Conta_Imprimir_Total_Pessoa varchar(255) = NULL,
+@Conta_Numero_Pessoas_Padrao decimal(18,4) = NULL,
+@Conta_Contra_Vale_Obrigatorio varchar(255) = NULL,
+@Conta_Valor_Minimo_Contra_Vale varchar(255) = NULL,
+@Conta_Maximo_Repique varchar(255) = NULL,
+@Conta_Msg_Promocional1 varchar(255) = NULL,
+@Conta_Msg_Promocional2 varchar(255) = NULL,
+@Conta_Msg_Promocional3 varchar(255) = NULL,
+@Conta_NaoPermitir_Fechamento_F4 varchar(255) = NULL,
+@Conta_NaoPermitir_Fechamento_F5 varchar(255) = NULL,
+@Conta_Pedir_Senha_Reabertura varchar(255) = NULL,
+@Conta_Imprimir_Primeiro_Pedido varchar(255) = NULL,
+@Conta_Imprimir_Tempo_Permanencia2 varchar(255) = NULL,
+@Conta_Senha_Para_Receber_Valor_Abaixo_Total varchar(255) = NULL,
+@Conta_Asterisco_Finaliza varchar(255) = NULL,
+@Conta_Imprime_Produto_2_Linha varchar(255) = NULL,
+@Conta_Imprime_Cupom_Senha_Expandido varchar(255) = NULL,
+@Conta_Imprime_Observacao_Produto varchar(255) = NULL,
+@Conta_Identificar_Consumidor varchar(255) = NULL,
+@Conta_Texto_Identifica_Consumidor varchar(255) = NULL,
+@Conta_Alertar_Repique_Dinheiro varchar(255) = NULL,
+@EndProcon varchar(255) = NULL,
+@EndAlerj varchar(255) = NULL,
+@TelProcon varchar(255) = NULL,
+@TelAlerj varchar(255) = NULL,
+@Conta_Perguntar_Se_Imprimir_Produtos_Ponto_Producao varchar(255) = NULL,
+@ImprimeHoraConferenciaProduto datetime = NULL,
+@Conta_Imprimir_Valores_Na_Conferencia_De_Conta varchar(255) = NULL,
+@ImprimirSomenteNomeESaldoParaRecebimentoAssinada varchar(255) = NULL
+AS
+UPDATE [Configurações Conta] SET [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] = @ImprimirSomenteNomeESaldoParaRecebimentoAssinada
+GO
+CREATE PROCEDURE [Configuracao_Controles_Update]
+@p1 varchar(255) = NULL,
+@Controle_Nao_Usar_Cartao varchar(255) = NULL,
+@Controle_Nao_Usar_Balcao varchar(255) = NULL,
+@Controle_Nao_Usar_Delivery varchar(255) = NULL,
+@Controle_Fidelidade varchar(255) = NULL,
+@Controle_Exibir_Mensagem_Assinada_Bloqueada varchar(255) = NULL,
+@Controle_Usar_Busca_Cliente_Loja varchar(255) = NULL,
+@Controle_Usar_Copa_4 varchar(255) = NULL,
+@Controle_Usar_Copa_5 varchar(255) = NULL,
+@Controle_Usar_Copa_6 varchar(255) = NULL,
+@Controle_Usar_Copa_7 varchar(255) = NULL,
+@Controle_Usar_Copa_8 varchar(255) = NULL,
+@Controle_Usar_Copa_9 varchar(255) = NULL,
+@Controle_Usar_Copa_10 varchar(255) = NULL,
+@Controle_Copia_Dados_Local varchar(255) = NULL,
+@Controle_Fornecedor_Obrigatorio_Cadastro_Produtos varchar(255) = NULL,
+@Controle_Permitir_Bloquear_Preco_Compra_Produto_Composto varchar(255) = NULL,
+@Controle_Senha_Teclado_Virtual varchar(255) = NULL,
+@Controle_Contabilizar_Ticket_Medio_Produto varchar(255) = NULL,
+@Controle_Ticket_Medio_Na_Tela varchar(255) = NULL,
+@HoraInicioInventarioSPED datetime = NULL,
+@GeraBlocoHMensal varchar(255) = NULL,
+@GeraBlocoHFev varchar(255) = NULL,
+@Controle_Solicitar_Sangria varchar(255) = NULL,
+@Controle_Valor_Sangria varchar(255) = NULL,
+@Controle_NFe_Reclassificacao_Caixa varchar(255) = NULL,
+@RegiaoObrigatoria varchar(255) = NULL,
+@Bloqueio_Vendas varchar(255) = NULL,
+@Bloqueio_Pedido_Vendas varchar(255) = NULL,
+@Bloqueio_Balcao varchar(255) = NULL,
+@Controle_Antec_dias_PV varchar(255) = NULL,
+@Controle_Antec_dias_PV2 varchar(255) = NULL,
+@Controle_Nao_Usar_Orcamento varchar(255) = NULL,
+@Controle_Nao_Usar_PedidoVenda varchar(255) = NULL,
+@LancarDespedicioCancelamentoItem varchar(255) = NULL,
+@BaixarDespedicioFechamentoCaixa bit = NULL,
+@NULL varchar(255) = NULL,
+@Booleano bit = NULL,
+@Booleano2 bit = NULL,
+@Controle_Teclado_Virtual_Para_Buscar_Cliente_Assinada varchar(255) = NULL,
+@Controle_Adicionar_Cliente_Assinada_com_Tecla_Enter varchar(255) = NULL,
+@Controle_Receber_Com_Enter_telas_Touch varchar(255) = NULL,
+@ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal bit = NULL,
+@EntradaMercadoriaBaixarXMLNFe varchar(255) = NULL,
+@EntradaMercadoriaValidarNFeOnline varchar(255) = NULL
+AS
+UPDATE [Configurações Controles] SET [GeraBlocoHMensal] = @GeraBlocoHMensal, [GeraBlocoHFev] = @GeraBlocoHFev, [LancarDespedicioCancelamentoItem] = @LancarDespedicioCancelamentoItem, [BaixarDespedicioFechamentoCaixa] = @BaixarDespedicioFechamentoCaixa, [ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal] = @ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal
+GO
+CREATE PROCEDURE [Configuracao_Geral_Update]
+@p1 varchar(255) = NULL,
+@Geral_Bairro varchar(255) = NULL,
+@Geral_DDD varchar(255) = NULL,
+@Geral_Pais varchar(255) = NULL,
+@multilojas varchar(255) = NULL,
+@Vendas_Pedir_Dados_Consumidor_ECF varchar(255) = NULL,
+@Geral_Email varchar(255) = NULL,
+@ConcessaoDF varchar(255) = NULL,
+@EnderecoCliFinalNaNfeRetornoConsignacao varchar(255) = NULL,
+@EnderecoCliFinalNaNfeRetornoComodato varchar(255) = NULL
+AS
+UPDATE [Configurações Geral] SET [ConcessaoDF] = @ConcessaoDF, [EnderecoCliFinalNaNfeRetornoConsignacao] = @EnderecoCliFinalNaNfeRetornoConsignacao, [EnderecoCliFinalNaNfeRetornoComodato] = @EnderecoCliFinalNaNfeRetornoComodato
+GO
+CREATE PROCEDURE [Configuracao_Perifericos_Update]
+@p1 varchar(255) = NULL,
+@Perifericos_NaoImprimir_Codigo_Interno_NoCupom varchar(255) = NULL,
+@Perifericos_Modelo_ECF varchar(255) = NULL,
+@Perifericos_Serie_ECF varchar(255) = NULL,
+@Perifericos_Modelo_Gaveta varchar(255) = NULL,
+@Perifericos_Controle_Abertura_Gaveta varchar(255) = NULL,
+@Perifericos_Display_Torre varchar(255) = NULL,
+@Perifericos_Serial_Display_Torre varchar(255) = NULL,
+@Perifericos_PinPad_Pendura varchar(255) = NULL,
+@Perifericos_Etiqueta_Balanca varchar(255) = NULL,
+@Perifericos_Caminho_TEF_Discado varchar(255) = NULL,
+@Perifericos_Caminho_TEF_Discado2 varchar(255) = NULL,
+@Perifericos_Vias_TEF varchar(255) = NULL,
+@Perifericos_TEF_Varios_Cupons_Cartao varchar(255) = NULL,
+@Perifericos_Serial_PinPad_Pendura varchar(255) = NULL,
+@Bematech_Restaurante varchar(255) = NULL,
+@Perifericos_Balanca_Serial varchar(255) = NULL,
+@Perifericos_Balanca_Bits_Segundo varchar(255) = NULL,
+@Perifericos_Balanca_Paridade varchar(255) = NULL,
+@Perifericos_Balanca_Bits_Dados varchar(255) = NULL,
+@Perifericos_Balanca_Bits_Parada varchar(255) = NULL,
+@Perifericos_Senha_Abertura_Gaveta varchar(255) = NULL,
+@Perifericos_Serial_ECF varchar(255) = NULL,
+@multilojas varchar(255) = NULL,
+@Perifericos_Caminho_TEF_Hipercard varchar(255) = NULL,
+@Perifericos_GECF_Remoto varchar(255) = NULL,
+@Perifericos_TEF_Direcao varchar(255) = NULL,
+@Perifericos_Balanca_Protocolo varchar(255) = NULL,
+@IPServidorTEF varchar(255) = NULL,
+@CodigoEmpresaTEF int = NULL,
+@CaminhoArquivoIntegracaoCatraca text = NULL,
+@MascaraIntegracaoCatraca varchar(255) = NULL,
+@RecebimentoComanda varchar(255) = NULL,
+@Perifericos_Imprimir_Relatorios_na_Impressora_de_Caixa varchar(255) = NULL
+AS
+UPDATE [Configurações Periféricos] SET [IPServidorTEF] = @IPServidorTEF, [CaminhoArquivoIntegracaoCatraca] = @CaminhoArquivoIntegracaoCatraca, [MascaraIntegracaoCatraca] = @MascaraIntegracaoCatraca, [RecebimentoComanda] = @RecebimentoComanda WHERE [CodigoEmpresaTEF] = @CodigoEmpresaTEF
+GO
+CREATE PROCEDURE [Configuracao_Vendas_Update]
+@p1 varchar(255) = NULL,
+@Vendas_Valor_Servico varchar(255) = NULL,
+@Vendas_Pedir_Atendente varchar(255) = NULL,
+@Vendas_Codigo_Barras varchar(255) = NULL,
+@Vendas_Cobrar_Fracoes_Pelo_Preco_Maior varchar(255) = NULL,
+@Vendas_Pedir_Senha_Cancelamento varchar(255) = NULL,
+@Vendas_Enter_Para_Cardapio varchar(255) = NULL,
+@Vendas_Nao_Imprimir_ProdutosF3 varchar(255) = NULL,
+@Vendas_Cabecalho_Pedido varchar(255) = NULL,
+@Vendas_Ocultar_Detalhes_Mapa varchar(255) = NULL,
+@Vendas_Bloquear_Enter_Mapa varchar(255) = NULL,
+@Vendas_Controle_Tablita varchar(255) = NULL,
+@Vendas_Nao_Arrendondar_UmTerco_Relatorios varchar(255) = NULL,
+@Vendas_NDiasPendura varchar(255) = NULL,
+@Vendas_Numeracao_Inicial_Mesa varchar(255) = NULL,
+@Vendas_Numeracao_Final_Mesa varchar(255) = NULL,
+@Vendas_Baixar_Estoque_OnLine varchar(255) = NULL,
+@Vendas_Busca_Padrao_Pedura decimal(18,4) = NULL,
+@Vendas_Pedir_Senha_Pendura varchar(255) = NULL,
+@Vendas_Senha_Para_Cortesia varchar(255) = NULL,
+@Vendas_Texto_Servico varchar(255) = NULL,
+@Vendas_Checar_Importacao_Tabela_Precos varchar(255) = NULL,
+@Vendas_Checar_Importacao_Clientes varchar(255) = NULL,
+@Vendas_Usar_Observacao_Por_Subgrupo varchar(255) = NULL,
+@Vendas_CortesiaExclusivo varchar(255) = NULL,
+@Vendas_Imprimir_Comprovante_Transferencia_Mesa varchar(255) = NULL,
+@Vendas_Imprimir_Comprovante_Transferencia_Item varchar(255) = NULL,
+@Vendas_Pedir_Senha_Transferencia_Item varchar(255) = NULL,
+@Vendas_Procura_Observacao_Codigo varchar(255) = NULL,
+@Vendas_Checar_Importacao_Funcionario varchar(255) = NULL,
+@Vendas_Tecla_Atalho_Sem_Quantidade varchar(255) = NULL,
+@Vendas_Nao_Carrega_Ultimo_Atendente varchar(255) = NULL,
+@Vendas_Pede_Senha_Atendente varchar(255) = NULL,
+@Vendas_Trazer_Itens_Como_Transferidos varchar(255) = NULL,
+@Vendas_Imprimir_Comprovante_Cancelamento_F9 varchar(255) = NULL,
+@Vendas_Desconto_Padrao_Somente_Subtotal varchar(255) = NULL,
+@Vendas_Optar_Por_Repique varchar(255) = NULL,
+@Vendas_RS_Obriga_ID_Consumidor varchar(255) = NULL,
+@PedirSomenteCPF varchar(255) = NULL,
+@Vendas_GravarServicoComoProduto varchar(255) = NULL,
+@Vendas_Impressao_Pendente varchar(255) = NULL
+AS
+UPDATE [Configurações Vendas] SET [PedirSomenteCPF] = @PedirSomenteCPF
+GO
+CREATE PROCEDURE [Configuracoes_Cartao_Seleciona]
+AS
+SELECT * FROM [Configurações Cartão]
+GO
+CREATE PROCEDURE [Configuracoes_Conta_Seleciona]
+AS
+SELECT * FROM [Configurações Conta]
+GO
+CREATE PROCEDURE [Configuracoes_Controles_Seleciona]
+AS
+SELECT * FROM [Configurações Controles]
+GO
+CREATE PROCEDURE [Configuracoes_Entrega]
+@p1 varchar(255) = NULL
+AS
+SELECT * FROM [Configurações Entrega]
+GO
+CREATE PROCEDURE [Configuracoes_Fechamento_Caixa]
+AS
+SELECT * FROM [Configurações Fechamento Caixa]
+GO
+CREATE PROCEDURE [Configuracoes_FidelidadeWeb_Seleciona]
+AS
+SELECT * FROM [ConfiguracoesFidelidadeWEB]
+GO
+CREATE PROCEDURE [Configuracoes_Geral]
+AS
+SELECT * FROM [Configurações Geral]
+GO
+CREATE PROCEDURE [Configuracoes_Perifericos_Seleciona]
+AS
+SELECT * FROM [Configurações Periféricos]
+GO
+CREATE PROCEDURE [Configuracoes_Rede]
+AS
+SELECT * FROM [Configurações Rede]
+GO
+CREATE PROCEDURE [Configuracoes_Tef_Seleciona]
+AS
+SELECT * FROM [ConfiguracoesTef]
+GO
+CREATE PROCEDURE [Configuracoes_Vendas_Seleciona]
+AS
+SELECT * FROM [Configurações Vendas]
+GO
+CREATE PROCEDURE [ConfiguracoesSat_Seleciona]
+AS
+SELECT * FROM [ConfiguracoesSat]
+GO
+CREATE PROCEDURE [ConfiguracoesSatProxy_Seleciona]
+AS
+SELECT * FROM [ConfiguracoesSat]
+GO
+CREATE PROCEDURE [ConfiguracoesSatRede_SelecionaXML]
+AS
+SELECT * FROM [ConfiguracoesSat]
+GO
+CREATE PROCEDURE [Consulta_Tipo_Nota_Emissao_NFe]
+AS
+SELECT * FROM [TipoNota]
+GO
+CREATE PROCEDURE [Conta_Corrente_Assinada_Delete]
+@p1 varchar(255) = NULL,
+@Nº_Cupom int = NULL,
+@Loja int = NULL,
+@Deletado decimal(18,4) = NULL,
+@OperadorDelete varchar(255) = NULL,
+@DataDelete datetime = NULL,
+@MotivoDelete varchar(255) = NULL,
+@Nothing varchar(255) = NULL,
+@guidVendaGravar varchar(255) = NULL,
+@SelecionaSaldoContaCorrente decimal(18,4) = NULL
+AS
+DELETE FROM [Conta Corrente Assinada] WHERE [Nº Cupom] = @Nº_Cupom AND [Loja] = @Loja AND [Deletado] = @Deletado
+GO
+CREATE PROCEDURE [Conta_Corrente_Assinada_Inserir]
+@p1 varchar(255) = NULL,
+@DayCaixa datetime = NULL,
+@Código_Cliente int = NULL,
+@Entrada decimal(18,4) = NULL,
+@Saida decimal(18,4) = NULL,
+@saldoCliente decimal(18,4) = NULL,
+@Nº_Cupom int = NULL,
+@Nº_Caixa int = NULL,
+@Loja int = NULL,
+@p10 bit = NULL,
+@p11 bit = NULL,
+@ljCliente decimal(18,4) = NULL,
+@Formata_Variant_Dados varchar(255) = NULL,
+@Pre_Pago decimal(18,4) = NULL,
+@cxUnificado decimal(18,4) = NULL,
+@Formata_Variant_Dados2 varchar(255) = NULL,
+@DayMov datetime = NULL,
+@expLive bit = NULL,
+@Ordem_Nota_Fiscal int = NULL,
+@GuidNfe varchar(255) = NULL,
+@NULL varchar(255) = NULL,
+@GuidVenda varchar(255) = NULL,
+@NULL2 varchar(255) = NULL,
+@Entrega_Programada decimal(18,4) = NULL
+AS
+INSERT INTO [Conta Corrente Assinada] ([Código Cliente], [Entrada], [Saida], [Nº Cupom], [Nº Caixa], [Loja], [Pre Pago], [Ordem Nota Fiscal], [GuidNfe], [GuidVenda], [Entrega_Programada]) VALUES (@Código_Cliente, @Entrada, @Saida, @Nº_Cupom, @Nº_Caixa, @Loja, @Pre_Pago, @Ordem_Nota_Fiscal, @GuidNfe, @GuidVenda, @Entrega_Programada)
+GO
+CREATE PROCEDURE [Conta_Corrente_Assinada_Insert_Baixa]
+@p1 varchar(255) = NULL,
+@Loja int = NULL,
+@Deletado decimal(18,4) = NULL,
+@LjCliente decimal(18,4) = NULL,
+@Pre_Pago decimal(18,4) = NULL,
+@DataHoraBaixa datetime = NULL,
+@Formata_DataRelatorios_Dados_ST varchar(255) = NULL,
+@Formata_DataRelatorios_Dados_ST2 varchar(255) = NULL
+AS
+INSERT INTO [Conta Corrente Assinada] ([Loja], [Deletado], [Pre Pago]) VALUES (@Loja, @Deletado, @Pre_Pago)
+GO
+CREATE PROCEDURE [Conta_Corrente_Assinada_Vincula_Cancelamento]
+AS
+SELECT * FROM [Conta Corrente Assinada]
+GO
+CREATE PROCEDURE [Conta_Corrente_Filtra_Grade]
+@Codigo decimal(18,4) = NULL,
+@Loja int = NULL,
+@Loja2 decimal(18,4) = NULL,
+@DataBusca1 datetime = NULL,
+@DataBusca2 datetime = NULL
+AS
+SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Conta_Corrente_Listagem_Cliente]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Conta_Corrente_Recalcula_Saldo]
+@p1 varchar(255) = NULL,
+@Código_Cliente int = NULL,
+@Loja int = NULL,
+@ValorDiferenca decimal(18,4) = NULL
+AS
+SELECT * FROM [Conta Corrente Assinada] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Conta_Corrente_Seleciona_Registro]
+@p1 varchar(255) = NULL,
+@Data_Caixa datetime = NULL,
+@Loja int = NULL,
+@Nº_Caixa int = NULL,
+@guidVendaGravar varchar(255) = NULL
+AS
+SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@Nº_Caixa IS NULL OR [Nº Caixa] = @Nº_Caixa)
+GO
+CREATE PROCEDURE [Conta_Corrente_Seleciona_Saldo]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Contadores_Carrega_Grade]
+AS
+SELECT * FROM [Contadores]
+GO
+CREATE PROCEDURE [Contadores_Delete_Registro]
+@CRC varchar(255) = NULL
+AS
+DELETE FROM [Contadores] WHERE [CRC] = @CRC
+GO
+CREATE PROCEDURE [Contadores_Filtra_Grade_Numerico]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Contadores]
+GO
+CREATE PROCEDURE [Contadores_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Contadores]
+GO
+CREATE PROCEDURE [Contadores_Inserir_Registro]
+@GUID varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@CRC varchar(255) = NULL,
+@NomeContador varchar(255) = NULL,
+@CPF varchar(255) = NULL,
+@CNPJ varchar(255) = NULL,
+@CEP varchar(255) = NULL,
+@Endereco varchar(255) = NULL,
+@Numero int = NULL,
+@Complemento varchar(255) = NULL,
+@Bairro varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@Fax varchar(255) = NULL,
+@Email varchar(255) = NULL,
+@Cidade varchar(255) = NULL,
+@Estado varchar(255) = NULL,
+@Cidade2 varchar(255) = NULL,
+@Estado2 varchar(255) = NULL
+AS
+INSERT INTO [Contadores] ([CRC], [NomeContador], [CPF], [CNPJ], [CEP], [Endereco], [Numero], [Complemento], [Bairro], [DDD], [Telefone], [Fax], [Email], [Cidade], [Estado]) VALUES (@CRC, @NomeContador, @CPF, @CNPJ, @CEP, @Endereco, @Numero, @Complemento, @Bairro, @DDD, @Telefone, @Fax, @Email, @Cidade, @Estado)
+GO
+CREATE PROCEDURE [Contadores_Seleciona_Registro]
+@Codigo varchar(255) = NULL
+AS
+SELECT * FROM [Contadores]
+GO
+CREATE PROCEDURE [Contadores_Seleciona_Registro_GUID]
+@Codigo varchar(255) = NULL
+AS
+SELECT * FROM [Contadores]
+GO
+CREATE PROCEDURE [Contadores_Update_Registro]
+@p1 datetime = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@CRCOriginal varchar(255) = NULL,
+@CRC varchar(255) = NULL,
+@NomeContador varchar(255) = NULL,
+@CPF varchar(255) = NULL,
+@CNPJ varchar(255) = NULL,
+@CEP varchar(255) = NULL,
+@Endereco varchar(255) = NULL,
+@Numero int = NULL,
+@Complemento varchar(255) = NULL,
+@Bairro varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@Fax varchar(255) = NULL,
+@Email varchar(255) = NULL,
+@Cidade varchar(255) = NULL,
+@Estado varchar(255) = NULL,
+@Cidade2 varchar(255) = NULL,
+@Estado2 varchar(255) = NULL
+AS
+UPDATE [Contadores] SET [CRC] = @CRC, [NomeContador] = @NomeContador, [CPF] = @CPF, [CNPJ] = @CNPJ, [CEP] = @CEP, [Endereco] = @Endereco, [Complemento] = @Complemento, [Bairro] = @Bairro, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [Cidade] = @Cidade, [Estado] = @Estado WHERE [Numero] = @Numero
+GO
+CREATE PROCEDURE [Contas_Fechadas_Update]
+@p1 varchar(255) = NULL,
+@Mesa int = NULL,
+@p3 datetime = NULL,
+@Operador varchar(255) = NULL,
+@Periodo varchar(255) = NULL,
+@Valor_Desconto decimal(18,4) = NULL,
+@OperadorDesconto varchar(255) = NULL,
+@ExpliqueDesconto varchar(255) = NULL,
+@arzCliente decimal(18,4) = NULL,
+@ValidadorDesconto varchar(255) = NULL,
+@Nullo varchar(255) = NULL,
+@Nullo2 varchar(255) = NULL,
+@arzCliente2 decimal(18,4) = NULL,
+@Nullo3 varchar(255) = NULL,
+@ValorDescontoCombo decimal(18,4) = NULL,
+@taxaEntrega decimal(18,4) = NULL,
+@valorDescontoFidelidade decimal(18,4) = NULL
+AS
+UPDATE [Contas Fechadas] SET [Valor Desconto] = @Valor_Desconto, [ValorDescontoCombo] = @ValorDescontoCombo WHERE [Mesa] = @Mesa
+GO
+CREATE PROCEDURE [Contas_Financeiras_Carrega]
+@ConfigLojaPadrao decimal(18,4) = NULL
+AS
+SELECT * FROM [Contas Financeiras]
+GO
+CREATE PROCEDURE [Contas_Financeiras_Carrega_Grade]
+AS
+SELECT * FROM [Contas Financeiras]
+GO
+CREATE PROCEDURE [Contas_Financeiras_Delete_Registro]
+@Código_Conta int = NULL,
+@Loja int = NULL
+AS
+DELETE FROM [Contas Financeiras] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja
+GO
+CREATE PROCEDURE [Contas_Financeiras_Filtra_Grade_Numero]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Contas_Financeiras_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Contas_Financeiras_Inserir_Registro]
+@p1 varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@p3 varchar(255) = NULL,
+@Loja int = NULL,
+@Limite varchar(255) = NULL,
+@Nome_Agencia varchar(255) = NULL,
+@CodAgencia varchar(255) = NULL,
+@Conta_Corrente varchar(255) = NULL,
+@Conta_Caixa int = NULL,
+@Código_Conta int = NULL,
+@ckbHabilitado bit = NULL,
+@CodigoConvenio int = NULL,
+@DigitoConvenio varchar(255) = NULL,
+@DigitoVerificadorAgencia varchar(255) = NULL,
+@DigitoVerificadorContaCorrente varchar(255) = NULL,
+@NomeFavorecido varchar(255) = NULL,
+@cnpjCpf varchar(255) = NULL,
+@Codigobanco int = NULL
+AS
+INSERT INTO [Contas Financeiras] ([Loja], [Limite], [Nome Agencia], [Conta Corrente], [Conta Caixa], [Código Conta], [CodigoConvenio], [DigitoConvenio], [DigitoVerificadorAgencia], [DigitoVerificadorContaCorrente], [NomeFavorecido], [Codigobanco]) VALUES (@Loja, @Limite, @Nome_Agencia, @Conta_Corrente, @Conta_Caixa, @Código_Conta, @CodigoConvenio, @DigitoConvenio, @DigitoVerificadorAgencia, @DigitoVerificadorContaCorrente, @NomeFavorecido, @Codigobanco)
+GO
+CREATE PROCEDURE [Contas_Financeiras_Seleciona_Registro]
+@Codigo decimal(18,4) = NULL,
+@Loja int = NULL,
+@Maximo bit = NULL
+AS
+SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Contas_Financeiras_Update_Registro]
+@p1 varchar(255) = NULL,
+@Loja int = NULL,
+@Nome_Conta varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@p5 varchar(255) = NULL,
+@Limite varchar(255) = NULL,
+@Nome_Agencia varchar(255) = NULL,
+@CodAgencia varchar(255) = NULL,
+@Conta_Corrente varchar(255) = NULL,
+@Conta_Caixa int = NULL,
+@ckbHabilitado bit = NULL,
+@CodigoConvenio int = NULL,
+@DigitoConvenio varchar(255) = NULL,
+@DigitoVerificadorAgencia varchar(255) = NULL,
+@DigitoVerificadorContaCorrente varchar(255) = NULL,
+@NomeFavorecido varchar(255) = NULL,
+@cnpjCpf varchar(255) = NULL,
+@Codigobanco int = NULL
+AS
+UPDATE [Contas Financeiras] SET [Nome Conta] = @Nome_Conta, [Limite] = @Limite, [Nome Agencia] = @Nome_Agencia, [Conta Corrente] = @Conta_Corrente, [Conta Caixa] = @Conta_Caixa, [DigitoConvenio] = @DigitoConvenio, [DigitoVerificadorAgencia] = @DigitoVerificadorAgencia, [DigitoVerificadorContaCorrente] = @DigitoVerificadorContaCorrente, [NomeFavorecido] = @NomeFavorecido WHERE [Loja] = @Loja AND [CodigoConvenio] = @CodigoConvenio AND [Codigobanco] = @Codigobanco
+GO
+CREATE PROCEDURE [Contas_Financeiras_Verifica_Codigo_Existente]
+@Código_Conta int = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Contas Financeiras] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Contas_Pagar_Carrega_Credores]
+@TextoNulo varchar(255) = NULL
+AS
+SELECT * FROM [Contas a Pagar]
+GO
+CREATE PROCEDURE [Contas_Pagar_Carrega_Grade]
+AS
+SELECT * FROM [Contas a Pagar]
+GO
+CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_1]
+@TextoNulo varchar(255) = NULL
+AS
+SELECT * FROM [Contas a Pagar]
+GO
+CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_2]
+@TextoNulo varchar(255) = NULL
+AS
+SELECT * FROM [Contas a Pagar]
+GO
+CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_2_de_plano1]
+@TextoNulo varchar(255) = NULL
+AS
+SELECT * FROM [Contas a Pagar]
+GO
+CREATE PROCEDURE [Contas_Pagar_Delete_Registro]
+@p1 varchar(255) = NULL,
+@Loja int = NULL,
+@Deletado decimal(18,4) = NULL,
+@OperadorDel varchar(255) = NULL,
+@DataDel datetime = NULL,
+@MotivoDel varchar(255) = NULL
+AS
+DELETE FROM [Contas a Pagar] WHERE [Loja] = @Loja AND [Deletado] = @Deletado
+GO
+CREATE PROCEDURE [Contas_Pagar_Existe]
+@p1 varchar(255) = NULL,
+@DataVcto datetime = NULL,
+@Valor decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Contas_Pagar_Filtra_DataVencimento]
+@Condicao datetime = NULL,
+@Condicao2 datetime = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Contas_Pagar_Filtra_Grade_Numerico]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Contas_Pagar_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Contas_Pagar_Inserir_Registro_01_28]
+@p1 varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@Emissao datetime = NULL,
+@ValidaFimSemana datetime = NULL,
+@Credor varchar(255) = NULL,
+@Valor decimal(18,4) = NULL,
+@p7 varchar(255) = NULL,
+@N_Documento varchar(255) = NULL,
+@Investimento varchar(255) = NULL,
+@CodigoBarra varchar(255) = NULL,
+@PlanoConta1 varchar(255) = NULL,
+@PlanoConta2 varchar(255) = NULL,
+@Historico varchar(255) = NULL,
+@Loja int = NULL,
+@Compra decimal(18,4) = NULL,
+@NumeroPedido decimal(18,4) = NULL,
+@Frete decimal(18,4) = NULL,
+@CNPJ varchar(255) = NULL,
+@IE varchar(255) = NULL,
+@UF varchar(255) = NULL,
+@Modelo_NF varchar(255) = NULL,
+@Serie_NF varchar(255) = NULL,
+@Subserie_NF varchar(255) = NULL,
+@CFOP varchar(255) = NULL,
+@CalculoICMS decimal(18,4) = NULL,
+@IsentaNaoTributada decimal(18,4) = NULL,
+@OutrasDespesas decimal(18,4) = NULL,
+@Modalidade_Frete varchar(255) = NULL,
+@Valor_ICMS decimal(18,4) = NULL,
+@N_Controle_Recebimento int = NULL
+AS
+INSERT INTO [Contas a Pagar] ([Operador], [Credor], [Valor], [N Documento], [Investimento], [Loja], [Compra], [Frete], [CNPJ], [IE], [UF], [Modelo NF], [Serie NF], [Subserie NF], [CFOP], [Modalidade Frete], [Valor ICMS], [N Controle Recebimento]) VALUES (@Operador, @Credor, @Valor, @N_Documento, @Investimento, @Loja, @Compra, @Frete, @CNPJ, @IE, @UF, @Modelo_NF, @Serie_NF, @Subserie_NF, @CFOP, @Modalidade_Frete, @Valor_ICMS, @N_Controle_Recebimento)
+GO
+CREATE PROCEDURE [Contas_Pagar_Pagamento]
+@p1 varchar(255) = NULL,
+@Loja int = NULL,
+@Pagamento decimal(18,4) = NULL,
+@DataPgto datetime = NULL,
+@ValorPgto decimal(18,4) = NULL,
+@p6 datetime = NULL,
+@Operador varchar(255) = NULL,
+@Histórico1 varchar(255) = NULL,
+@ContaFinanceira decimal(18,4) = NULL,
+@Cheque varchar(255) = NULL,
+@EmissaoPgto datetime = NULL,
+@Multiplo bit = NULL
+AS
+SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Contas_Pagar_Pagamento_Seleciona_Contas_Bancarias]
+@Loja int = NULL
+AS
+SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Contas_Pagar_Seleciona_Registro]
+@Codigo decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Contas_Pagar_Seleciona_Registro_GUID]
+@Codigo varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Contas_Pagar_Update_Registro_01_28]
+@p1 varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Data_Emissão datetime = NULL,
+@DataVcto datetime = NULL,
+@Credor varchar(255) = NULL,
+@Valor decimal(18,4) = NULL,
+@Banco varchar(255) = NULL,
+@N_Documento varchar(255) = NULL,
+@Investimento varchar(255) = NULL,
+@Código_Barras float = NULL,
+@PlanoContas1 varchar(255) = NULL,
+@PlanoContas2 varchar(255) = NULL,
+@Historico varchar(255) = NULL,
+@NumeroControle decimal(18,4) = NULL,
+@Loja int = NULL,
+@Frete decimal(18,4) = NULL,
+@CNPJ varchar(255) = NULL,
+@IE varchar(255) = NULL,
+@UF varchar(255) = NULL,
+@Modelo_NF varchar(255) = NULL,
+@Serie_NF varchar(255) = NULL,
+@Subserie_NF varchar(255) = NULL,
+@CFOP varchar(255) = NULL,
+@BaseCalculo decimal(18,4) = NULL,
+@Isenta decimal(18,4) = NULL,
+@Outras varchar(255) = NULL,
+@Modalidade decimal(18,4) = NULL,
+@Valor_ICMS decimal(18,4) = NULL
+AS
+UPDATE [Contas a Pagar] SET [Data Emissão] = @Data_Emissão, [Credor] = @Credor, [Valor] = @Valor, [Banco] = @Banco, [N Documento] = @N_Documento, [Investimento] = @Investimento, [Frete] = @Frete, [CNPJ] = @CNPJ, [IE] = @IE, [UF] = @UF, [Modelo NF] = @Modelo_NF, [Serie NF] = @Serie_NF, [Subserie NF] = @Subserie_NF, [CFOP] = @CFOP, [Outras] = @Outras, [Valor ICMS] = @Valor_ICMS WHERE [Código Barras] = @Código_Barras AND [Loja] = @Loja
+GO
+CREATE PROCEDURE [Contas_Reimpressas_Inserir]
+@p1 varchar(255) = NULL,
+@Mesa decimal(18,4) = NULL,
+@DataHora datetime = NULL,
+@Operador varchar(255) = NULL,
+@Periodo decimal(18,4) = NULL,
+@Motivo varchar(255) = NULL,
+@Valor decimal(18,4) = NULL,
+@Cliente decimal(18,4) = NULL,
+@Código_Loja int = NULL,
+@GravarEmMoviment bit = NULL,
+@Data_Caixa datetime = NULL,
+@LjCliente decimal(18,4) = NULL
+AS
+INSERT INTO [Contas Reimpressas] ([Código Loja], [Data Caixa]) VALUES (@Código_Loja, @Data_Caixa)
+GO
+CREATE PROCEDURE [ContasFechadasStatus]
+AS
+SELECT * FROM [Contas Fechadas]
+GO
+CREATE PROCEDURE [ContasFinanceiras_Carrega_BancosBacen]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Contas Financeiras]
+GO
+CREATE PROCEDURE [Controle_Tablita_Carrega_Grade_Funcionario]
+AS
+SELECT * FROM [Controle Tablita]
+GO
+CREATE PROCEDURE [Controle_Tablita_Carrega_Lcto_Funcionario]
+@Codigo float = NULL
+AS
+SELECT * FROM [Controle Tablita] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+GO
+CREATE PROCEDURE [Controle_Tablita_Seleciona_Funcionario]
+@Atendente decimal(18,4) = NULL
+AS
+SELECT * FROM [Controle Tablita]
+GO
+CREATE PROCEDURE [ControleAcessoDelete]
+@operador decimal(18,4) = NULL,
+@p2 decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Controle Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [ControleAcessoInsert]
+@p1 varchar(255) = NULL,
+@guid_value varchar(255) = NULL,
+@TerminalNumero decimal(18,4) = NULL,
+@Loja int = NULL,
+@getPed bit = NULL
+AS
+SELECT * FROM [Controle Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [ControleAcessoSelect]
+@p1 decimal(18,4) = NULL,
+@TerminalNumero decimal(18,4) = NULL,
+@Loja int = NULL,
+@getPed bit = NULL,
+@ModoSistema bit = NULL,
+@ModoSistema2 bit = NULL
+AS
+SELECT * FROM [Controle Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [CotacaodePrecos_Insert]
+@p1 varchar(255) = NULL,
+@p2 datetime = NULL,
+@GetRowCellDisplayText varchar(255) = NULL,
+@GetRowCellDisplayText2 varchar(255) = NULL,
+@Código_Fornecedor1 int = NULL,
+@null varchar(255) = NULL,
+@Código_Fornecedor2 int = NULL,
+@null2 varchar(255) = NULL,
+@Código_Fornecedor3 int = NULL,
+@null3 varchar(255) = NULL,
+@Código_Fornecedor4 int = NULL,
+@null4 varchar(255) = NULL,
+@GetRowCellDisplayText3 varchar(255) = NULL,
+@GetRowCellDisplayText4 varchar(255) = NULL,
+@GetRowCellDisplayText5 varchar(255) = NULL,
+@GetRowCellDisplayText6 varchar(255) = NULL,
+@GetRowCellDisplayText7 varchar(255) = NULL,
+@GetRowCellDisplayText8 varchar(255) = NULL,
+@GridView2 varchar(255) = NULL,
+@p20 decimal(18,4) = NULL,
+@GetRowCellDisplayText9 varchar(255) = NULL,
+@GetRowCellDisplayText10 varchar(255) = NULL,
+@GridView22 varchar(255) = NULL,
+@p24 bit = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@GridView23 varchar(255) = NULL,
+@GetRowCellDisplayText11 varchar(255) = NULL
+AS
+INSERT INTO [Cotação de Preços] ([Código Fornecedor1], [Código Fornecedor2], [Código Fornecedor3], [Código Fornecedor4]) VALUES (@Código_Fornecedor1, @Código_Fornecedor2, @Código_Fornecedor3, @Código_Fornecedor4)
+GO
+CREATE PROCEDURE [CST_Carrega_Grade]
+AS
+SELECT * FROM [CST]
+GO
+CREATE PROCEDURE [CST_Filtra_Grade]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [CST]
+GO
+CREATE PROCEDURE [CST_Seleciona_Registro]
+@Codigo varchar(255) = NULL,
+@rbCSOSN bit = NULL
+AS
+SELECT * FROM [CST]
+GO
+CREATE PROCEDURE [Desconto_Inserir]
+@p1 varchar(255) = NULL,
+@NumeroCupom decimal(18,4) = NULL,
+@OperadorDesconto varchar(255) = NULL,
+@Valor_Total decimal(18,4) = NULL,
+@Número_Pessoas int = NULL,
+@Telefone varchar(255) = NULL,
+@Período varchar(255) = NULL,
+@Mesa int = NULL,
+@hrOperacao datetime = NULL,
+@Loja int = NULL,
+@Nº_Caixa int = NULL,
+@Caixa decimal(18,4) = NULL,
+@CodigoClienteFidelidade decimal(18,4) = NULL,
+@vrCartao bit = NULL,
+@TipoDescontoFidelidade varchar(255) = NULL,
+@Setor varchar(255) = NULL,
+@LojaClienteFidelidade decimal(18,4) = NULL,
+@CupomFidelidade varchar(255) = NULL,
+@expLive bit = NULL,
+@guidNFE varchar(255) = NULL,
+@NULL varchar(255) = NULL,
+@guidVenda varchar(255) = NULL,
+@NULL2 varchar(255) = NULL,
+@p24 bit = NULL
+AS
+INSERT INTO [Descontos] ([Valor Total], [Número Pessoas], [Período], [Mesa], [Loja], [Nº Caixa], [Setor]) VALUES (@Valor_Total, @Número_Pessoas, @Período, @Mesa, @Loja, @Nº_Caixa, @Setor)
+GO
+CREATE PROCEDURE [Desconto_Seleciona_Infos_Conta]
+AS
+SELECT * FROM [Descontos]
+GO
+CREATE PROCEDURE [Descontos_Tipos_Carrega_Grade]
+AS
+SELECT * FROM [Descontos Tipos]
+GO
+CREATE PROCEDURE [Descontos_Tipos_Deleta_Registro]
+AS
+DELETE FROM [Descontos Tipos]
+GO
+CREATE PROCEDURE [Descontos_Tipos_Filtra_Grade_Booleano]
+@p1 varchar(255) = NULL,
+@Nullo varchar(255) = NULL
+AS
+SELECT * FROM [Descontos Tipos]
+GO
+CREATE PROCEDURE [Descontos_Tipos_Filtra_Grade_Texto_Numero]
+@p1 varchar(255) = NULL,
+@Nullo varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL
+AS
+SELECT * FROM [Descontos Tipos]
+GO
+CREATE PROCEDURE [Descontos_Tipos_Inserir]
+@p1 varchar(255) = NULL,
+@Valor_Desconto decimal(18,4) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Reais varchar(255) = NULL,
+@ChkTodosSubgrupos bit = NULL,
+@Código_Validador int = NULL
+AS
+INSERT INTO [Descontos Tipos] ([Valor Desconto], [Reais], [Código Validador]) VALUES (@Valor_Desconto, @Reais, @Código_Validador)
+GO
+CREATE PROCEDURE [Descontos_Tipos_Seleciona_Registro]
+AS
+SELECT * FROM [Descontos Tipos]
+GO
+CREATE PROCEDURE [Descontos_Tipos_Seleciona_Registro_Maximo]
+AS
+SELECT * FROM [Descontos Tipos]
+GO
+CREATE PROCEDURE [Descontos_Tipos_Update]
+@p1 varchar(255) = NULL,
+@Nome_Desconto varchar(255) = NULL,
+@Valor_Desconto decimal(18,4) = NULL,
+@p4 datetime = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Reais varchar(255) = NULL,
+@ChkTodosSubgrupos bit = NULL,
+@Código_Validador int = NULL
+AS
+UPDATE [Descontos Tipos] SET [Nome Desconto] = @Nome_Desconto, [Valor Desconto] = @Valor_Desconto, [Reais] = @Reais WHERE [Código Validador] = @Código_Validador
+GO
+CREATE PROCEDURE [Diferencas_Caixa_Inserir]
+@p1 varchar(255) = NULL,
+@Nº_Caixa int = NULL,
+@Loja int = NULL,
+@Nº_Fechamento int = NULL,
+@Operador varchar(255) = NULL,
+@Tipo_Pagamento int = NULL,
+@Diferença decimal(18,4) = NULL,
+@Período varchar(255) = NULL
+AS
+INSERT INTO [Diferenças de Caixa] ([Nº Caixa], [Loja], [Nº Fechamento], [Operador], [Tipo Pagamento], [Diferença], [Período]) VALUES (@Nº_Caixa, @Loja, @Nº_Fechamento, @Operador, @Tipo_Pagamento, @Diferença, @Período)
+GO
+CREATE PROCEDURE [Divide_Cupom_Cancela]
+AS
+SELECT * FROM [Divide Cupom]
+GO
+CREATE PROCEDURE [Divide_Cupom_Insert]
+@p1 varchar(255) = NULL,
+@Código_Pagamento int = NULL,
+@Valor decimal(18,4) = NULL,
+@Cartão decimal(18,4) = NULL,
+@Encerrado bit = NULL,
+@CartaoTipo varchar(255) = NULL,
+@Codigo decimal(18,4) = NULL,
+@Desconto decimal(18,4) = NULL,
+@GuidVenda varchar(255) = NULL,
+@valorAcrescimo decimal(18,4) = NULL,
+@NsuTef varchar(255) = NULL,
+@totalConta decimal(18,4) = NULL
+AS
+INSERT INTO [Divide Cupom] ([Código Pagamento], [Valor], [Cartão], [Encerrado], [Desconto], [GuidVenda], [NsuTef]) VALUES (@Código_Pagamento, @Valor, @Cartão, @Encerrado, @Desconto, @GuidVenda, @NsuTef)
+GO
+CREATE PROCEDURE [Divide_Cupom_Update_Encerrado]
+@p1 varchar(255) = NULL,
+@Contador int = NULL,
+@Encerrado bit = NULL,
+@COO int = NULL
+AS
+UPDATE [Divide Cupom] SET [Encerrado] = @Encerrado, [COO] = @COO WHERE [Contador] = @Contador
+GO
+CREATE PROCEDURE [ECF_Log_Insert]
+@p1 varchar(255) = NULL,
+@CCF int = NULL,
+@coo int = NULL,
+@hrEmissao datetime = NULL,
+@SUBTOTAL_DOCUMENTO decimal(18,4) = NULL,
+@SubtotalDesconto decimal(18,4) = NULL,
+@TipoDesconto varchar(255) = NULL,
+@Acrescimo_Subtotal decimal(18,4) = NULL,
+@TipoAcrescimo varchar(255) = NULL,
+@Total_Documento decimal(18,4) = NULL,
+@Cancelado varchar(255) = NULL,
+@Cancelamento_Acrescimo decimal(18,4) = NULL,
+@OrdemAplicacao varchar(255) = NULL,
+@NomeAdquirente varchar(255) = NULL,
+@CPF_CNPJ varchar(255) = NULL,
+@p16 decimal(18,4) = NULL,
+@cupom_fiscal decimal(18,4) = NULL,
+@ConfigDiaECF datetime = NULL,
+@arzCaixa decimal(18,4) = NULL,
+@arzLoja decimal(18,4) = NULL,
+@NumeroECF decimal(18,4) = NULL,
+@GNF decimal(18,4) = NULL,
+@GRG decimal(18,4) = NULL,
+@CDC decimal(18,4) = NULL,
+@SimboloReferente varchar(255) = NULL,
+@Booleano bit = NULL,
+@Suprimento decimal(18,4) = NULL,
+@Dinheiro decimal(18,4) = NULL,
+@Cheque decimal(18,4) = NULL,
+@Cartao decimal(18,4) = NULL,
+@Ticket decimal(18,4) = NULL,
+@ContraVale decimal(18,4) = NULL,
+@Pendura decimal(18,4) = NULL,
+@Cortesia decimal(18,4) = NULL,
+@Booleano2 bit = NULL,
+@Booleano3 bit = NULL,
+@Booleano4 bit = NULL,
+@Booleano5 bit = NULL,
+@codigo_cliente decimal(18,4) = NULL,
+@loja_cliente decimal(18,4) = NULL,
+@chave_nfe varchar(255) = NULL,
+@DataCaixa datetime = NULL,
+@Periodo decimal(18,4) = NULL,
+@num_cupom varchar(255) = NULL,
+@Nun_Serie_nf decimal(18,4) = NULL,
+@Nun_Serie_nf2 decimal(18,4) = NULL,
+@Nat_Op varchar(255) = NULL,
+@GeraMD5AnexoIII varchar(255) = NULL,
+@TIPO_EMISSAO datetime = NULL,
+@p50 varchar(255) = NULL,
+@Booleano6 bit = NULL,
+@TotalDocumento decimal(18,4) = NULL
+AS
+INSERT INTO [ECF Log] ([CCF], [coo], [SUBTOTAL DOCUMENTO], [Acrescimo Subtotal], [Total Documento], [Cancelado], [Cancelamento Acrescimo], [CPF/CNPJ], [cupom fiscal], [Suprimento], [chave_nfe], [num_cupom], [TIPO EMISSAO]) VALUES (@CCF, @coo, @SUBTOTAL_DOCUMENTO, @Acrescimo_Subtotal, @Total_Documento, @Cancelado, @Cancelamento_Acrescimo, @CPF_CNPJ, @cupom_fiscal, @Suprimento, @chave_nfe, @num_cupom, @TIPO_EMISSAO)
+GO
+CREATE PROCEDURE [ECF_Log_Item_Insert]
+@Nº_Serie_ECF_1 varchar(255) = NULL,
+@Nº_ECF_2 int = NULL,
+@COO_3 bigint = NULL,
+@CCF_4 bigint = NULL,
+@Numero_Item_5 int = NULL,
+@Código_Item_6 float = NULL,
+@Nome_Item_7 varchar(255) = NULL,
+@Quantidade_8 float = NULL,
+@Unidade_9 varchar(255) = NULL,
+@Valor_Unitario_10 decimal(18,4) = NULL,
+@Desconto_11 decimal(18,4) = NULL,
+@Acrescimo_12 decimal(18,4) = NULL,
+@Valor_Liquido_13 decimal(18,4) = NULL,
+@Tributo_15 varchar(255) = NULL,
+@Cancelado_16 varchar(255) = NULL,
+@Quantidade_Cancelada_17 float = NULL,
+@Valor_Cancelado_18 decimal(18,4) = NULL,
+@Cancelamento_Acrescimo_19 decimal(18,4) = NULL,
+@Decimal_Quantidade_20 int = NULL,
+@Decimal_Valor_21 int = NULL,
+@Data_Movimento_22 datetime = NULL,
+@Data_Hora_Venda_23 datetime = NULL,
+@Nº_Caixa_24 int = NULL,
+@Nº_Loja_25 int = NULL,
+@Cupom_Fiscal_26 bit = NULL,
+@PED_27 bit = NULL,
+@CNFM_28 bit = NULL,
+@CFOP_29 varchar(255) = NULL,
+@CST_30 varchar(255) = NULL,
+@NFe_31 bit = NULL,
+@ValorPIS decimal(18,4) = NULL,
+@BaseCalculoPIS decimal(18,4) = NULL,
+@CST_PIS_32 varchar(255) = NULL,
+@PIS_TIPO_CALCULO_33 varchar(255) = NULL,
+@PIS_VALOR_34 decimal(18,4) = NULL,
+@PIS_PERCENTUAL_35 decimal(18,4) = NULL,
+@TIPO_ITEM_36 varchar(255) = NULL,
+@CST_COFINS_37 varchar(255) = NULL,
+@COFINS_TIPO_CALCULO_38 varchar(255) = NULL,
+@COFINS_VALOR_39 decimal(18,4) = NULL,
+@COFINS_PERCENTUAL_40 decimal(18,4) = NULL,
+@TIPO_EMISSAO_42 bit = NULL,
+@CSOSN bit = NULL,
+@BC_ICMSST_Entrada decimal(18,4) = NULL,
+@Valor_ICMSST_Entrada decimal(18,4) = NULL,
+@Cod_Fornecedor_ST int = NULL,
+@NF_Fornec_ST varchar(255) = NULL,
+@Serie_NF_ST varchar(255) = NULL,
+@Gravar_em_Moviment_49 bit = NULL,
+@GuidNfe varchar(50) = NULL,
+@Frete decimal(18,4) = NULL,
+@Seguro decimal(18,4) = NULL,
+@Aliquota_14 decimal(18,4) = NULL,
+@BaseCalculoICMS decimal(18,4) = NULL,
+@BaseCalculoFinalICMS decimal(18,4) = NULL,
+@ValorICMS decimal(18,4) = NULL,
+@PER_REDUCAO_BC_ICMS_41 decimal(18,4) = NULL,
+@AliquotaCredito decimal(18,4) = NULL,
+@CreditoICMS decimal(18,4) = NULL,
+@BaseCalcCOFINS decimal(18,4) = NULL,
+@ValorCOFINS decimal(18,4) = NULL,
+@MovimentaEstoque bit = NULL,
+@GuidVenda varchar(50) = NULL
+AS
+INSERT INTO [ECF Log] ([Nº Serie ECF], [Nº ECF], [coo], [CCF], [Numero Item], [ITEM], [Nome Item], [Quantidade], [Unidade], [Valor Unitario], [Desconto], [Acrescimo], [Valor Liquido], [Tributo], [Cancelado], [Quantidade Cancelada], [Valor Cancelado], [Cancelamento Acrescimo], [Decimal Quantidade], [Decimal Valor], [DATA MOVIMENTO], [Data Hora Venda], [nº caixa], [Nº Loja], [cupom fiscal], [PED], [cnfm], [CFOP], [CST], [nf-e], [ValorPIS], [BaseCalculoPIS], [CST PIS], [PIS TIPO CALCULO], [PIS VALOR], [PIS PERCENTUAL], [TIPO ITEM], [CST COFINS], [COFINS TIPO CALCULO], [COFINS VALOR], [COFINS PERCENTUAL], [TIPO EMISSAO], [CSOSN], [BC_ICMSST_Entrada], [Valor_ICMSST_Entrada], [Cod_Fornecedor_ST], [NF_Fornec_ST], [Serie_NF_ST], [Gravar em Moviment], [GuidNfe], [Frete], [Seguro], [Aliquota], [BaseCalculoICMS], [BaseCalculoFinalICMS], [ValorICMS], [PER REDUCAO BC ICMS], [AliquotaCredito], [CreditoICMS], [BaseCalcCOFINS], [ValorCOFINS], [MovimentaEstoque], [GuidVenda]) VALUES (@Nº_Serie_ECF_1, @Nº_ECF_2, @COO_3, @CCF_4, @Numero_Item_5, @Código_Item_6, @Nome_Item_7, @Quantidade_8, @Unidade_9, @Valor_Unitario_10, @Desconto_11, @Acrescimo_12, @Valor_Liquido_13, @Tributo_15, @Cancelado_16, @Quantidade_Cancelada_17, @Valor_Cancelado_18, @Cancelamento_Acrescimo_19, @Decimal_Quantidade_20, @Decimal_Valor_21, @Data_Movimento_22, @Data_Hora_Venda_23, @Nº_Caixa_24, @Nº_Loja_25, @Cupom_Fiscal_26, @PED_27, @CNFM_28, @CFOP_29, @CST_30, @NFe_31, @ValorPIS, @BaseCalculoPIS, @CST_PIS_32, @PIS_TIPO_CALCULO_33, @PIS_VALOR_34, @PIS_PERCENTUAL_35, @TIPO_ITEM_36, @CST_COFINS_37, @COFINS_TIPO_CALCULO_38, @COFINS_VALOR_39, @COFINS_PERCENTUAL_40, @TIPO_EMISSAO_42, @CSOSN, @BC_ICMSST_Entrada, @Valor_ICMSST_Entrada, @Cod_Fornecedor_ST, @NF_Fornec_ST, @Serie_NF_ST, @Gravar_em_Moviment_49, @GuidNfe, @Frete, @Seguro, @Aliquota_14, @BaseCalculoICMS, @BaseCalculoFinalICMS, @ValorICMS, @PER_REDUCAO_BC_ICMS_41, @AliquotaCredito, @CreditoICMS, @BaseCalcCOFINS, @ValorCOFINS, @MovimentaEstoque, @GuidVenda)
+GO
+CREATE PROCEDURE [ECF_Log_Item_Update]
+@p1 varchar(255) = NULL,
+@NumeroECF decimal(18,4) = NULL,
+@coo int = NULL,
+@Numero_Item int = NULL,
+@Cancelado varchar(255) = NULL
+AS
+UPDATE [ECF Log] SET [coo] = @coo, [Cancelado] = @Cancelado WHERE [Numero Item] = @Numero_Item
+GO
+CREATE PROCEDURE [ECFs_em_Uso_Delete]
+@Nome_Caixa varchar(255) = NULL
+AS
+DELETE FROM [ECFs em Uso] WHERE [Nome Caixa] = @Nome_Caixa
+GO
+CREATE PROCEDURE [ECFs_em_Uso_Select]
+AS
+SELECT * FROM [ECFs em Uso]
+GO
+CREATE PROCEDURE [ECFs_Insert]
+@Numero_ECF int = NULL,
+@SERIE_ECF varchar(255) = NULL,
+@CaixaNumero decimal(18,4) = NULL,
+@ConfigCNPJ varchar(255) = NULL,
+@modelo_ecf varchar(255) = NULL,
+@marca_ecf varchar(255) = NULL,
+@TipoFisicoEcf varchar(255) = NULL,
+@VersaoSBEcf varchar(255) = NULL,
+@DataHoraSWBasico datetime = NULL,
+@ConfigIE varchar(255) = NULL,
+@cnieeEcf varchar(255) = NULL
+AS
+INSERT INTO [ECFs] ([Numero ECF], [SERIE ECF], [modelo ecf], [marca ecf]) VALUES (@Numero_ECF, @SERIE_ECF, @modelo_ecf, @marca_ecf)
+GO
+CREATE PROCEDURE [ECFs_Update]
+@Numero_ECF int = NULL,
+@SERIE_ECF varchar(255) = NULL,
+@CaixaNumero decimal(18,4) = NULL,
+@ConfigCNPJ varchar(255) = NULL,
+@modelo_ecf varchar(255) = NULL,
+@marca_ecf varchar(255) = NULL,
+@TipoFisicoEcf varchar(255) = NULL,
+@VersaoSBEcf varchar(255) = NULL,
+@DataHoraSWBasico datetime = NULL
+AS
+UPDATE [ECFs] SET [SERIE ECF] = @SERIE_ECF, [modelo ecf] = @modelo_ecf, [marca ecf] = @marca_ecf WHERE [Numero ECF] = @Numero_ECF
+GO
+CREATE PROCEDURE [Entrega_Consulta_Status_PedidoOnline]
+@CodigoIntegracao int = NULL,
+@CodigoExterno int = NULL
+AS
+SELECT * FROM [pedido] WHERE (@CodigoIntegracao IS NULL OR [CodigoIntegracao] = @CodigoIntegracao) AND (@CodigoExterno IS NULL OR [CodigoExterno] = @CodigoExterno)
+GO
+CREATE PROCEDURE [Entrega_Pagamento_Delete]
+@Nº_Pedido int = NULL
+AS
+DELETE FROM [Entrega Pagamento] WHERE [Nº Pedido] = @Nº_Pedido
+GO
+CREATE PROCEDURE [Entrega_Pagamento_Inserir]
+@Nº_Pedido_1 int = NULL,
+@Forma_de_Pagamento_2 varchar(255) = NULL,
+@Valor_3 decimal(18,4) = NULL,
+@Codigo_4 int = NULL
+AS
+INSERT INTO [Entrega Pagamento] ([Nº Pedido], [Forma de Pagamento], [Valor], [Codigo]) VALUES (@Nº_Pedido_1, @Forma_de_Pagamento_2, @Valor_3, @Codigo_4)
+GO
+CREATE PROCEDURE [Estoque_Atualizar_Item_Composto]
+@p1 varchar(255) = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+UPDATE [Estoque] SET [Quantidade] = @Quantidade WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [Estoque_Aumenta_Estoque]
+AS
+SELECT * FROM [Estoque]
+GO
+CREATE PROCEDURE [Estoque_Auxiliar_Carrega_Grade]
+AS
+SELECT * FROM [Estoque Auxiliar]
+GO
+CREATE PROCEDURE [Estoque_Auxiliar_Deleta_Produto]
+@p1 varchar(255) = NULL,
+@GetRowCellDisplayText varchar(255) = NULL,
+@Loja int = NULL
+AS
+DELETE FROM [Estoque Auxiliar] WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [Estoque_Auxiliar_Delete_Registro]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+DELETE FROM [Estoque Auxiliar] WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [Estoque_Auxiliar_Filtra_Grade_Numero]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Estoque Auxiliar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Estoque_Auxiliar_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Estoque Auxiliar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Estoque_Auxiliar_Inserir_Registro]
+@p1 varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Nome_Estoque varchar(255) = NULL,
+@Loja int = NULL
+AS
+INSERT INTO [Estoque Auxiliar] ([Nome Estoque], [Loja]) VALUES (@Nome_Estoque, @Loja)
+GO
+CREATE PROCEDURE [Estoque_Auxiliar_Seleciona_Registro]
+@Código int = NULL,
+@Loja int = NULL,
+@Maximo bit = NULL
+AS
+SELECT * FROM [Estoque Auxiliar] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Estoque_Auxiliar_Update_Registro]
+@p1 varchar(255) = NULL,
+@Loja int = NULL,
+@p3 datetime = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Nome_Estoque varchar(255) = NULL
+AS
+UPDATE [Estoque Auxiliar] SET [Nome Estoque] = @Nome_Estoque WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [Estoque_Baixa_Estoque]
+@p1 varchar(255) = NULL,
+@p2 decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Estoque_Baixa_Estoque_Auxiliar]
+@Produto varchar(255) = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Auxiliar decimal(18,4) = NULL
+AS
+SELECT * FROM [Estoque]
+GO
+CREATE PROCEDURE [Estoque_Inserir_Registro_01_30]
+@p1 varchar(255) = NULL,
+@Produto varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@QtdeEstoque decimal(18,4) = NULL,
+@QtdeMinima decimal(18,4) = NULL,
+@UnidadeVenda varchar(255) = NULL,
+@Grupo varchar(255) = NULL,
+@Subgrupo varchar(255) = NULL,
+@Composto bit = NULL,
+@NaoExibirCardapio bit = NULL,
+@Preço_Venda decimal(18,4) = NULL,
+@Preço_Compra decimal(18,4) = NULL,
+@Fornecedor varchar(255) = NULL,
+@Local_Impressão varchar(255) = NULL,
+@Fator decimal(18,4) = NULL,
+@Unidade_Compra varchar(255) = NULL,
+@Tecla_Terminal varchar(255) = NULL,
+@Pesável bit = NULL,
+@Processado decimal(18,4) = NULL,
+@Imposto decimal(18,4) = NULL,
+@Código_Referência varchar(255) = NULL,
+@Auditoria bit = NULL,
+@Cobrar_Serviço bit = NULL,
+@Cobrar_Consumação bit = NULL,
+@PontosFidelidade decimal(18,4) = NULL,
+@Tributo varchar(255) = NULL,
+@setor varchar(255) = NULL,
+@Validade1 varchar(255) = NULL,
+@Validade2 varchar(255) = NULL,
+@Receita varchar(255) = NULL,
+@CreditosPromoter decimal(18,4) = NULL,
+@Loja int = NULL,
+@QtdeMaximaVenda decimal(18,4) = NULL,
+@Descrição_Produto varchar(255) = NULL,
+@Margem_Lucro decimal(18,4) = NULL,
+@Texto_Fiscal varchar(255) = NULL,
+@TextoBotao varchar(255) = NULL,
+@Permitir_Venda_Fracionada bit = NULL,
+@Boqueta bit = NULL,
+@Ticket1a1 bit = NULL,
+@Complemento varchar(255) = NULL,
+@Desconto_Automatico decimal(18,4) = NULL,
+@Color1 varchar(255) = NULL,
+@Color2 varchar(255) = NULL,
+@Color3 varchar(255) = NULL,
+@CFOP varchar(255) = NULL,
+@CST varchar(255) = NULL,
+@CSOSN_Entrada bit = NULL,
+@IPI decimal(18,4) = NULL,
+@Redução_ICMS decimal(18,4) = NULL,
+@Exige_Observação decimal(18,4) = NULL,
+@Tributo_Compra varchar(255) = NULL,
+@TempoEntregaAdicional decimal(18,4) = NULL,
+@NaoEstoqueOnLine bit = NULL,
+@InventarioFechamento bit = NULL,
+@Digitot bit = NULL,
+@Medidor_Fluxo_Digitot varchar(255) = NULL,
+@ChoppControl bit = NULL,
+@ProdutoHappyHour varchar(255) = NULL,
+@AbateHappyHour bit = NULL,
+@Codigo_Happy_Hour int = NULL,
+@Menor_de_Idade decimal(18,4) = NULL,
+@TextoBtPocket varchar(255) = NULL,
+@PontoDeTroca decimal(18,4) = NULL,
+@Bloquear_Preço decimal(18,4) = NULL,
+@AtualizacaoPrecoData datetime = NULL,
+@Novo_Preço decimal(18,4) = NULL,
+@IAT varchar(255) = NULL,
+@IPPT varchar(255) = NULL,
+@AtualizacaoNaoExibirnoCardapioData datetime = NULL,
+@AtualizacaoNaoExibirCardapio bit = NULL,
+@Periodicidade_Inventario varchar(255) = NULL,
+@Ordem_Touch int = NULL,
+@MaisVendido bit = NULL,
+@OrdemMaisVendido decimal(18,4) = NULL,
+@Plano1 varchar(255) = NULL,
+@Plano2 varchar(255) = NULL,
+@ImprimeScreen bit = NULL,
+@Código_Fornecedor int = NULL,
+@Nao_Vendavel bit = NULL,
+@Promo_Habilitado decimal(18,4) = NULL,
+@Promo_Data_Inicio datetime = NULL,
+@Promo_Data_Fim datetime = NULL,
+@Promo_Hora_Inicio varchar(255) = NULL,
+@Promo_Hora_Fim varchar(255) = NULL,
+@Promo_Domingo decimal(18,4) = NULL,
+@Promo_Segunda decimal(18,4) = NULL,
+@Promo_Terça decimal(18,4) = NULL,
+@Promo_Quarta decimal(18,4) = NULL,
+@Promo_Quinta decimal(18,4) = NULL,
+@Promo_Sexta decimal(18,4) = NULL,
+@Promo_Sabado decimal(18,4) = NULL,
+@Promo_Preço decimal(18,4) = NULL,
+@Promo_Percentual decimal(18,4) = NULL,
+@VenderEmPromo bit = NULL,
+@ExibeOsAdicional bit = NULL,
+@AdicionalEmCascata bit = NULL,
+@ApenasUmAdicional bit = NULL,
+@Nao_Vender_Adicional bit = NULL,
+@Quantidade_Maxima_Adicionais decimal(18,4) = NULL,
+@COD_NCM int = NULL,
+@Contabilizar_Ticket_medio decimal(18,4) = NULL,
+@linha_wisr varchar(255) = NULL,
+@PIS decimal(18,4) = NULL,
+@COFINS decimal(18,4) = NULL,
+@Quantidade_Minima_Adicionais decimal(18,4) = NULL,
+@TIPO_ITEM varchar(255) = NULL,
+@AliquotaPISValor decimal(18,4) = NULL,
+@PIS_Tipo_Calculo varchar(255) = NULL,
+@CST_PIS varchar(255) = NULL,
+@AliquotaCOFINSValor decimal(18,4) = NULL,
+@COFINS_TIPO_CALCULO varchar(255) = NULL,
+@CST_COFINS varchar(255) = NULL,
+@RedBaseICMS decimal(18,4) = NULL,
+@CFOP_Entrada varchar(255) = NULL,
+@CST_CSOSN varchar(255) = NULL,
+@CSOSN bit = NULL,
+@AliquotaPISValorEntrada decimal(18,4) = NULL,
+@AliquotaPISPerEntrada decimal(18,4) = NULL,
+@PIS_Tipo_Calculo_Entrada varchar(255) = NULL,
+@CST_PIS_Entrada varchar(255) = NULL,
+@AliquotaCOFINSValorEntrada decimal(18,4) = NULL,
+@AliquotaCOFINSPerEntrada decimal(18,4) = NULL,
+@COFINS_Tipo_Calculo_Entrada varchar(255) = NULL,
+@CST_COFINS_Entrada varchar(255) = NULL,
+@PermitirIdentificacao bit = NULL,
+@ExibirComoAdicional bit = NULL,
+@CodigoExportacao int = NULL,
+@CodigoBarras bit = NULL,
+@ExibirComoHappyHour bit = NULL,
+@CodigoNaturezaReceita int = NULL,
+@codigoServicoAbrasf varchar(255) = NULL,
+@ExigibilidadeISS varchar(255) = NULL,
+@incentivoFiscal bit = NULL,
+@NaturezaOperacaoISSQN varchar(255) = NULL
+AS
+INSERT INTO [Estoque] ([Produto], [Operador], [Grupo], [Subgrupo], [Preço Venda], [Preço Compra], [Fornecedor], [Local Impressão], [Unidade Compra], [Tecla Terminal], [Pesável], [Processado], [Imposto], [Código Referência], [Auditoria], [Cobrar Serviço], [Cobrar Consumação], [Tributo], [setor], [Validade1], [Validade2], [Receita], [Loja], [Descrição Produto], [Margem Lucro], [Texto Fiscal], [Permitir Venda Fracionada], [Complemento], [Desconto Automatico], [CFOP], [CST], [CSOSN_Entrada], [IPI], [Redução ICMS], [Exige Observação], [Tributo Compra], [Medidor Fluxo Digitot], [ProdutoHappyHour], [Codigo Happy Hour], [Menor de Idade], [Bloquear Preço], [Novo Preço], [IAT], [IPPT], [Periodicidade Inventario], [Ordem Touch], [Código Fornecedor], [Nao Vendavel], [Promo Habilitado], [Promo Data Inicio], [Promo Data Fim], [Promo Hora Inicio], [Promo Hora Fim], [Promo Domingo], [Promo Segunda], [Promo Terça], [Promo Quarta], [Promo Quinta], [Promo Sexta], [Promo Sabado], [Promo Preço], [Promo Percentual], [Nao Vender Adicional], [Quantidade Maxima Adicionais], [COD_NCM], [Contabilizar_Ticket_medio], [linha_wisr], [PIS], [COFINS], [Quantidade Minima Adicionais], [TIPO_ITEM], [PIS_Tipo_Calculo], [CST_PIS], [COFINS_TIPO_CALCULO], [CST_COFINS], [CSOSN], [PIS_Tipo_Calculo_Entrada], [CST_PIS_Entrada], [COFINS_Tipo_Calculo_Entrada], [CST_COFINS_Entrada], [ExibirComoAdicional], [CodigoExportacao], [ExibirComoHappyHour], [CodigoNaturezaReceita], [ExigibilidadeISS], [NaturezaOperacaoISSQN]) VALUES (@Produto, @Operador, @Grupo, @Subgrupo, @Preço_Venda, @Preço_Compra, @Fornecedor, @Local_Impressão, @Unidade_Compra, @Tecla_Terminal, @Pesável, @Processado, @Imposto, @Código_Referência, @Auditoria, @Cobrar_Serviço, @Cobrar_Consumação, @Tributo, @setor, @Validade1, @Validade2, @Receita, @Loja, @Descrição_Produto, @Margem_Lucro, @Texto_Fiscal, @Permitir_Venda_Fracionada, @Complemento, @Desconto_Automatico, @CFOP, @CST, @CSOSN_Entrada, @IPI, @Redução_ICMS, @Exige_Observação, @Tributo_Compra, @Medidor_Fluxo_Digitot, @ProdutoHappyHour, @Codigo_Happy_Hour, @Menor_de_Idade, @Bloquear_Preço, @Novo_Preço, @IAT, @IPPT, @Periodicidade_Inventario, @Ordem_Touch, @Código_Fornecedor, @Nao_Vendavel, @Promo_Habilitado, @Promo_Data_Inicio, @Promo_Data_Fim, @Promo_Hora_Inicio, @Promo_Hora_Fim, @Promo_Domingo, @Promo_Segunda, @Promo_Terça, @Promo_Quarta, @Promo_Quinta, @Promo_Sexta, @Promo_Sabado, @Promo_Preço, @Promo_Percentual, @Nao_Vender_Adicional, @Quantidade_Maxima_Adicionais, @COD_NCM, @Contabilizar_Ticket_medio, @linha_wisr, @PIS, @COFINS, @Quantidade_Minima_Adicionais, @TIPO_ITEM, @PIS_Tipo_Calculo, @CST_PIS, @COFINS_TIPO_CALCULO, @CST_COFINS, @CSOSN, @PIS_Tipo_Calculo_Entrada, @CST_PIS_Entrada, @COFINS_Tipo_Calculo_Entrada, @CST_COFINS_Entrada, @ExibirComoAdicional, @CodigoExportacao, @ExibirComoHappyHour, @CodigoNaturezaReceita, @ExigibilidadeISS, @NaturezaOperacaoISSQN)
+GO
+CREATE PROCEDURE [Estoque_Seleciona_Compos_Produto]
+@ProdutoNivel_1 decimal(18,4) = NULL,
+@Loja int = NULL,
+@Estoque_OnLine bit = NULL
+AS
+SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Estoque_Terminais_Carrega_Grade]
+AS
+SELECT * FROM [Estoque]
+GO
+CREATE PROCEDURE [Estoque_Terminais_Delete]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+DELETE FROM [Estoque] WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [Estoque_Terminais_Filtra_Grade_Numero]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Estoque_Terminais_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Estoque_Terminais_Inserir]
+@p1 varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Terminal int = NULL,
+@PontoProducao varchar(255) = NULL,
+@Estoque decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+INSERT INTO [Estoque] ([Terminal], [Loja]) VALUES (@Terminal, @Loja)
+GO
+CREATE PROCEDURE [Estoque_Terminais_Seleciona_Registro]
+@p1 varchar(255) = NULL,
+@Loja int = NULL,
+@Maximo bit = NULL
+AS
+SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Estoque_Terminais_Update]
+@p1 varchar(255) = NULL,
+@Loja int = NULL,
+@p3 datetime = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Terminal int = NULL,
+@PontoProducao varchar(255) = NULL,
+@Estoque decimal(18,4) = NULL
+AS
+UPDATE [Estoque] SET [Terminal] = @Terminal WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [Estoque_Terminais_Verifica_Repetido]
+@p1 varchar(255) = NULL,
+@PontoProducao varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Estoque_Update_Registro_01_30]
+@p1 varchar(255) = NULL,
+@p2 datetime = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Estoque decimal(18,4) = NULL,
+@Quantidade_Mínima decimal(18,4) = NULL,
+@UnidadeVenda varchar(255) = NULL,
+@Grupo varchar(255) = NULL,
+@Subgrupo varchar(255) = NULL,
+@Produto_Composto bit = NULL,
+@NaoExibirCardapio bit = NULL,
+@Preço_Venda decimal(18,4) = NULL,
+@Preço_Compra decimal(18,4) = NULL,
+@FornNomeAnt varchar(255) = NULL,
+@Local_Impressão varchar(255) = NULL,
+@Fator decimal(18,4) = NULL,
+@Unidade_Compra varchar(255) = NULL,
+@Tecla_Terminal varchar(255) = NULL,
+@Pesável bit = NULL,
+@Processado decimal(18,4) = NULL,
+@UcDadosFiscais1 decimal(18,4) = NULL,
+@RefAnt varchar(255) = NULL,
+@Auditoria bit = NULL,
+@Cobrar_Serviço bit = NULL,
+@Cobrar_Consumação bit = NULL,
+@PontosFidelidade decimal(18,4) = NULL,
+@UcDadosFiscais12 varchar(255) = NULL,
+@setor varchar(255) = NULL,
+@Validade1 varchar(255) = NULL,
+@Validade2 varchar(255) = NULL,
+@Receita varchar(255) = NULL,
+@CreditosPromoter decimal(18,4) = NULL,
+@QuantidadeMaximaVenda decimal(18,4) = NULL,
+@Descrição_Produto varchar(255) = NULL,
+@Margem_Lucro decimal(18,4) = NULL,
+@UcDadosFiscais13 varchar(255) = NULL,
+@TextoBotao varchar(255) = NULL,
+@CodigoProduto int = NULL,
+@Loja int = NULL,
+@Permitir_Venda_Fracionada bit = NULL,
+@Imprimir_Boqueta varchar(255) = NULL,
+@Imprimir_Ticket_1_a_1 varchar(255) = NULL,
+@ChkComplemento bit = NULL,
+@ChkDescontoAutomatico bit = NULL,
+@ColorEdit1 varchar(255) = NULL,
+@ColorEdit2 varchar(255) = NULL,
+@ColorEdit3 varchar(255) = NULL,
+@CfopCompra decimal(18,4) = NULL,
+@PilotoFiscal varchar(255) = NULL,
+@IsCsosn bit = NULL,
+@IPI decimal(18,4) = NULL,
+@Redução_ICMS decimal(18,4) = NULL,
+@Exige_Observação decimal(18,4) = NULL,
+@Tributo_Compra varchar(255) = NULL,
+@TempoEntregaAdicional decimal(18,4) = NULL,
+@NaoEstoqueOnLine bit = NULL,
+@p56 bit = NULL,
+@Inventario bit = NULL,
+@Digitot bit = NULL,
+@DigitotMedidor decimal(18,4) = NULL,
+@ChoppControl bit = NULL,
+@ProdutoHappyHour varchar(255) = NULL,
+@Abate_Produto_Happy_Hour decimal(18,4) = NULL,
+@Codigo_Happy_Hour int = NULL,
+@MenorIdade bit = NULL,
+@TextoPocket varchar(255) = NULL,
+@PontoDesconto decimal(18,4) = NULL,
+@Bloquear_Preço decimal(18,4) = NULL,
+@DataAtualizacaoPreco datetime = NULL,
+@Novo_Preço decimal(18,4) = NULL,
+@UcDadosFiscais14 varchar(255) = NULL,
+@UcDadosFiscais15 varchar(255) = NULL,
+@Data_Atualização_não_Exibir_no_Cardápio datetime = NULL,
+@AtualizacaoNaoExibirCardapio bit = NULL,
+@Periodicidade_Inventario varchar(255) = NULL,
+@OrdemSubgrupo decimal(18,4) = NULL,
+@MaisVendido bit = NULL,
+@OrdemMaisVendido decimal(18,4) = NULL,
+@Plano1 varchar(255) = NULL,
+@Plano2 varchar(255) = NULL,
+@Imprimir_Monitor bit = NULL,
+@FornAnt decimal(18,4) = NULL,
+@Nao_Vendavel bit = NULL,
+@Promo_Habilitado decimal(18,4) = NULL,
+@Promo_Data_Inicio datetime = NULL,
+@Promo_Data_Fim datetime = NULL,
+@Promo_Hora_Inicio varchar(255) = NULL,
+@Promo_Hora_Fim varchar(255) = NULL,
+@Promo_Domingo decimal(18,4) = NULL,
+@Promo_Segunda decimal(18,4) = NULL,
+@Promo_Terça decimal(18,4) = NULL,
+@Promo_Quarta decimal(18,4) = NULL,
+@Promo_Quinta decimal(18,4) = NULL,
+@Promo_Sexta decimal(18,4) = NULL,
+@Promo_Sabado decimal(18,4) = NULL,
+@Promo_Preço decimal(18,4) = NULL,
+@Promo_Percentual decimal(18,4) = NULL,
+@VenderEmPromocao bit = NULL,
+@Exibe_Adicional decimal(18,4) = NULL,
+@AdicionalApenasCascata bit = NULL,
+@ApenasUmAdicional bit = NULL,
+@Nao_Vender_Adicional bit = NULL,
+@Quantidade_Maxima_Adicionais decimal(18,4) = NULL,
+@UcDadosFiscais16 varchar(255) = NULL,
+@Contabilizar_Ticket_medio decimal(18,4) = NULL,
+@linha_wisr varchar(255) = NULL,
+@AliquotaPISPer decimal(18,4) = NULL,
+@AliquotaCOFINSPer decimal(18,4) = NULL,
+@Quantidade_Minima_Adicionais decimal(18,4) = NULL,
+@UcDadosFiscais17 varchar(255) = NULL,
+@AliquotaPISValor decimal(18,4) = NULL,
+@TipoCalculoPIS decimal(18,4) = NULL,
+@UcDadosFiscais18 varchar(255) = NULL,
+@AliquotaCOFINSValor decimal(18,4) = NULL,
+@TipoCalculoCOFINS decimal(18,4) = NULL,
+@UcDadosFiscais19 varchar(255) = NULL,
+@UcDadosFiscais110 decimal(18,4) = NULL,
+@UcDadosFiscais111 varchar(255) = NULL,
+@PilotoFiscalEntrada varchar(255) = NULL,
+@IsCsosnEntrada bit = NULL,
+@AliquotaPISValorEntrada decimal(18,4) = NULL,
+@AliquotaPISPerEntrada decimal(18,4) = NULL,
+@TipoCalculoPisEntrada varchar(255) = NULL,
+@CST_PIS_Entrada varchar(255) = NULL,
+@AliquotaCOFINSValorEntrada decimal(18,4) = NULL,
+@AliquotaCOFINSPerEntrada decimal(18,4) = NULL,
+@TipoCalculoCofinsEntrada varchar(255) = NULL,
+@CST_COFINS_Entrada varchar(255) = NULL,
+@PermitirIdentificacao bit = NULL,
+@ExibiComoAdicional bit = NULL,
+@CodigoExportacao int = NULL,
+@CodigoBarras bit = NULL,
+@ExibirHappyHour bit = NULL,
+@CodigoNaturezaReceita int = NULL,
+@CodServiceIss varchar(255) = NULL,
+@ExigibilidadeISS varchar(255) = NULL,
+@IncentivoFiscal bit = NULL,
+@NaturezaServicoIss decimal(18,4) = NULL
+AS
+UPDATE [Estoque] SET [Quantidade Mínima] = @Quantidade_Mínima, [Grupo] = @Grupo, [Subgrupo] = @Subgrupo, [Produto Composto] = @Produto_Composto, [Preço Venda] = @Preço_Venda, [Preço Compra] = @Preço_Compra, [Local Impressão] = @Local_Impressão, [Unidade Compra] = @Unidade_Compra, [Tecla Terminal] = @Tecla_Terminal, [Pesável] = @Pesável, [Processado] = @Processado, [Auditoria] = @Auditoria, [Cobrar Serviço] = @Cobrar_Serviço, [Cobrar Consumação] = @Cobrar_Consumação, [setor] = @setor, [Validade1] = @Validade1, [Validade2] = @Validade2, [Receita] = @Receita, [Descrição Produto] = @Descrição_Produto, [Margem Lucro] = @Margem_Lucro, [Permitir Venda Fracionada] = @Permitir_Venda_Fracionada, [Imprimir Boqueta] = @Imprimir_Boqueta, [Imprimir Ticket 1 a 1] = @Imprimir_Ticket_1_a_1, [IPI] = @IPI, [Redução ICMS] = @Redução_ICMS, [Exige Observação] = @Exige_Observação, [Tributo Compra] = @Tributo_Compra, [ProdutoHappyHour] = @ProdutoHappyHour, [Abate Produto Happy Hour] = @Abate_Produto_Happy_Hour, [Bloquear Preço] = @Bloquear_Preço, [Novo Preço] = @Novo_Preço, [Data Atualização não Exibir no Cardápio] = @Data_Atualização_não_Exibir_no_Cardápio, [Periodicidade Inventario] = @Periodicidade_Inventario, [Imprimir Monitor] = @Imprimir_Monitor, [Nao Vendavel] = @Nao_Vendavel, [Promo Habilitado] = @Promo_Habilitado, [Promo Data Inicio] = @Promo_Data_Inicio, [Promo Data Fim] = @Promo_Data_Fim, [Promo Hora Inicio] = @Promo_Hora_Inicio, [Promo Hora Fim] = @Promo_Hora_Fim, [Promo Domingo] = @Promo_Domingo, [Promo Segunda] = @Promo_Segunda, [Promo Terça] = @Promo_Terça, [Promo Quarta] = @Promo_Quarta, [Promo Quinta] = @Promo_Quinta, [Promo Sexta] = @Promo_Sexta, [Promo Sabado] = @Promo_Sabado, [Promo Preço] = @Promo_Preço, [Promo Percentual] = @Promo_Percentual, [Exibe Adicional] = @Exibe_Adicional, [Nao Vender Adicional] = @Nao_Vender_Adicional, [Quantidade Maxima Adicionais] = @Quantidade_Maxima_Adicionais, [Contabilizar_Ticket_medio] = @Contabilizar_Ticket_medio, [linha_wisr] = @linha_wisr, [Quantidade Minima Adicionais] = @Quantidade_Minima_Adicionais, [CST_PIS_Entrada] = @CST_PIS_Entrada, [CST_COFINS_Entrada] = @CST_COFINS_Entrada, [ExigibilidadeISS] = @ExigibilidadeISS WHERE [CodigoProduto] = @CodigoProduto AND [Loja] = @Loja AND [Codigo Happy Hour] = @Codigo_Happy_Hour AND [CodigoExportacao] = @CodigoExportacao AND [CodigoNaturezaReceita] = @CodigoNaturezaReceita
+GO
+CREATE PROCEDURE [Estoque_Verifica_Auxiliar]
+@Terminal int = NULL,
+@Local_Produção varchar(255) = NULL
+AS
+SELECT * FROM [Estoque]
+GO
+CREATE PROCEDURE [Estoque_Verifica_Auxiliar_Produto]
+@Produto varchar(255) = NULL,
+@Auxiliar varchar(255) = NULL
+AS
+SELECT * FROM [Estoque]
+GO
+CREATE PROCEDURE [EstoqueAcrescentaCompra]
+@Contador int = NULL,
+@CONTADOR2 varchar(255) = NULL,
+@Quantidade decimal(18,4) = NULL
+AS
+SELECT * FROM [Estoque] WHERE (@Contador IS NULL OR [Contador] = @Contador)
+GO
+CREATE PROCEDURE [EstoqueAuxiliar_Cria]
+@Código_Produto float = NULL,
+@Quantidade_Transferência decimal(18,4) = NULL,
+@Código_Estoque decimal(18,4) = NULL,
+@LojaEstoque decimal(18,4) = NULL
+AS
+SELECT * FROM [Estoque Auxiliar] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto) AND (@Código_Estoque IS NULL OR [Código Estoque] = @Código_Estoque)
+GO
+CREATE PROCEDURE [EstoqueFornecedor_Delete]
+@CodigoProduto int = NULL,
+@Loja int = NULL,
+@gcFornecedores varchar(255) = NULL,
+@gcFornecedores2 varchar(255) = NULL
+AS
+DELETE FROM [Estoque] WHERE [CodigoProduto] = @CodigoProduto AND [Loja] = @Loja
+GO
+CREATE PROCEDURE [EstoqueFornecedor_Insert]
+@CodigoProduto int = NULL,
+@Loja int = NULL,
+@Fornecedor varchar(255) = NULL,
+@x01txtCodigoReferencia varchar(255) = NULL
+AS
+INSERT INTO [Estoque] ([CodigoProduto], [Loja], [Fornecedor]) VALUES (@CodigoProduto, @Loja, @Fornecedor)
+GO
+CREATE PROCEDURE [EstoqueFornecedor_Select]
+@CodigoProduto int = NULL
+AS
+SELECT * FROM [Estoque] WHERE (@CodigoProduto IS NULL OR [CodigoProduto] = @CodigoProduto)
+GO
+CREATE PROCEDURE [EstoqueSelectProduto]
+@Codigo_Produto_1 int = NULL,
+@Loja_2 int = NULL
+AS
+SELECT * FROM [Estoque] WHERE (@Codigo_Produto_1 IS NULL OR [CodigoProduto] = @Codigo_Produto_1) AND (@Loja_2 IS NULL OR [Loja] = @Loja_2)
+GO
+CREATE PROCEDURE [Fechamento_Caixa_Finalizar]
+@p1 varchar(255) = NULL,
+@AberturaData datetime = NULL,
+@Fechamento decimal(18,4) = NULL
+AS
+SELECT * FROM [Fechamento de Caixa]
+GO
+CREATE PROCEDURE [Fechamento_Caixa_Inserir]
+@p1 varchar(255) = NULL,
+@Abertura datetime = NULL,
+@Operador_Abertura varchar(255) = NULL,
+@SaldoAbertura decimal(18,4) = NULL,
+@Troco decimal(18,4) = NULL,
+@Período varchar(255) = NULL,
+@Fechamento datetime = NULL,
+@Operador_Fechamento varchar(255) = NULL,
+@SaldoFechamento decimal(18,4) = NULL,
+@Contador int = NULL,
+@vlrTotal decimal(18,4) = NULL,
+@p12 varchar(255) = NULL,
+@p13 varchar(255) = NULL,
+@Loja int = NULL,
+@Movimento datetime = NULL,
+@Importado bit = NULL,
+@Finalizado bit = NULL
+AS
+INSERT INTO [Fechamento de Caixa] ([Operador Abertura], [Troco], [Período], [Operador Fechamento], [Loja], [Importado], [Finalizado]) VALUES (@Operador_Abertura, @Troco, @Período, @Operador_Fechamento, @Loja, @Importado, @Finalizado)
+GO
+CREATE PROCEDURE [Fechamento_Caixa_Inserir_Abertura]
+@p1 varchar(255) = NULL,
+@Operador_Fechamento varchar(255) = NULL,
+@NFechamento decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+INSERT INTO [Fechamento de Caixa] ([Operador Fechamento], [Loja]) VALUES (@Operador_Fechamento, @Loja)
+GO
+CREATE PROCEDURE [Fechamento_Caixa_Limpa_Locais]
+AS
+DELETE FROM [Fechamento de Caixa]
+GO
+CREATE PROCEDURE [Fechamento_Caixa_Seleciona_Entradas]
+AS
+SELECT * FROM [Fechamento de Caixa]
+GO
+CREATE PROCEDURE [Fechamento_Caixa_Verifica_Movimento_Em_Aberto]
+AS
+SELECT * FROM [Fechamento de Caixa]
+GO
+CREATE PROCEDURE [Fechamento_Conta_Delete]
+AS
+DELETE FROM [Fechamento de Caixa]
+GO
+CREATE PROCEDURE [Fechamento_Conta_Mesa_Cartao]
+@Nº_Cupom_1 int = NULL,
+@Mesa_2 int = NULL,
+@Operador_3 varchar(255) = NULL,
+@Período_4 varchar(255) = NULL,
+@Nº_Pessoas_6 int = NULL,
+@Sem_Serviço_8 decimal(18,4) = NULL,
+@Imprimir varchar(255) = NULL,
+@Numero_Sequencia_9 int = NULL,
+@Loja_Cliente_13 varchar(255) = NULL,
+@Nº_Cupom_Central_14 int = NULL,
+@Validador_Desconto_15 decimal(18,4) = NULL,
+@Valor_Desconto_Combo varchar(255) = NULL,
+@Valor_Taxa_Entrega varchar(255) = NULL,
+@Valor_Desconto_7 decimal(18,4) = NULL,
+@Operador_Desconto_10 decimal(18,4) = NULL,
+@Motivo_Desconto_11 decimal(18,4) = NULL,
+@Cliente_Desconto_12 decimal(18,4) = NULL
+AS
+SELECT * FROM [Fechamento de Caixa] WHERE (@Nº_Cupom_1 IS NULL OR [Nº Cupom] = @Nº_Cupom_1) AND (@Mesa_2 IS NULL OR [Mesa] = @Mesa_2) AND (@Nº_Pessoas_6 IS NULL OR [Nº Pessoas] = @Nº_Pessoas_6) AND (@Numero_Sequencia_9 IS NULL OR [Numero Sequencia] = @Numero_Sequencia_9) AND (@Loja_Cliente_13 IS NULL OR [Loja Cliente] = @Loja_Cliente_13) AND (@Nº_Cupom_Central_14 IS NULL OR [Nº Cupom Central] = @Nº_Cupom_Central_14)
+GO
+CREATE PROCEDURE [Fechamento_Conta_Mudar_Operador]
+@p1 varchar(255) = NULL,
+@Operador_Fechamento varchar(255) = NULL
+AS
+SELECT * FROM [Fechamento de Caixa]
+GO
+CREATE PROCEDURE [Fechamento_Conta_Seleciona_Atendentes]
+@p1 varchar(255) = NULL,
+@Config_Conta_Exibir_Todos_Atendentes_NaConta bit = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Fechamento de Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Fechamento_Conta_Seleciona_Infos]
+AS
+SELECT * FROM [Fechamento de Caixa]
+GO
+CREATE PROCEDURE [Fechamento_Conta_Seleciona_Produtos]
+@Mesa int = NULL
+AS
+SELECT * FROM [Fechamento de Caixa] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa)
+GO
+CREATE PROCEDURE [Fechamento_Conta_Seleciona_Produtos_Fracionados]
+@Mesa int = NULL
+AS
+SELECT * FROM [Fechamento de Caixa] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa)
+GO
+CREATE PROCEDURE [Fechamento_Inserir_Conciliacao]
+@p1 varchar(255) = NULL,
+@Nº_Caixa int = NULL,
+@OperadorAb varchar(255) = NULL,
+@codigoPedidoVenda varchar(255) = NULL,
+@Tipo_Pagamento bit = NULL,
+@Valor_Apurado decimal(18,4) = NULL,
+@Loja int = NULL,
+@ValorBD decimal(18,4) = NULL,
+@ContaDeposito decimal(18,4) = NULL,
+@p10 varchar(255) = NULL,
+@DateInterval datetime = NULL,
+@Cartao bit = NULL,
+@Ticket bit = NULL,
+@DataAbertura datetime = NULL,
+@p15 bit = NULL,
+@p16 bit = NULL,
+@OpFechamento varchar(255) = NULL,
+@Data_Hora_Fechamento datetime = NULL,
+@Período varchar(255) = NULL,
+@Conciliado bit = NULL,
+@Local bit = NULL,
+@Fechamento decimal(18,4) = NULL,
+@Operador varchar(255) = NULL,
+@Credor varchar(255) = NULL,
+@Agencia varchar(255) = NULL,
+@cancelamentoPedidoVenda bit = NULL
+AS
+INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Tipo Pagamento], [Valor Apurado], [Loja], [Data/Hora Fechamento], [Período], [Operador], [Credor]) VALUES (@Nº_Caixa, @Tipo_Pagamento, @Valor_Apurado, @Loja, @Data_Hora_Fechamento, @Período, @Operador, @Credor)
+GO
+CREATE PROCEDURE [Fechamento_Seleciona_NºAtual]
+AS
+SELECT * FROM [Fechamento de Caixa]
+GO
+CREATE PROCEDURE [Fechamentos_Recebidos_Select]
+@p1 varchar(255) = NULL,
+@Arquivo decimal(18,4) = NULL,
+@Arquivo2 decimal(18,4) = NULL,
+@Arquivo3 decimal(18,4) = NULL,
+@Tabela varchar(255) = NULL,
+@Arquivo4 varchar(255) = NULL
+AS
+SELECT * FROM [Fechamentos Recebidos]
+GO
+CREATE PROCEDURE [Fidelidade_Update_Cliente_Produto]
+@p1 varchar(255) = NULL,
+@Cliente varchar(255) = NULL,
+@Loja_Cliente decimal(18,4) = NULL
+AS
+UPDATE [Produto] SET [Cliente] = @Cliente WHERE [Loja Cliente] = @Loja_Cliente
+GO
+CREATE PROCEDURE [FluxoCaixa_Delete]
+AS
+DELETE FROM [Fluxo de Caixa]
+GO
+CREATE PROCEDURE [Folha_Inventario_filtra_relatorio]
+@DataInicio datetime = NULL,
+@p2 varchar(255) = NULL,
+@loja int = NULL,
+@PrecoMedio bit = NULL,
+@Detalhe_Data bit = NULL
+AS
+SELECT * FROM [Folha_Inventario] WHERE (@loja IS NULL OR [loja] = @loja)
+GO
+CREATE PROCEDURE [Folha_Inventario_Insert_Registro]
+@p1 varchar(255) = NULL,
+@Código_Produto float = NULL,
+@loja int = NULL,
+@preco decimal(18,4) = NULL,
+@preco_medio decimal(18,4) = NULL,
+@SaldoInicial decimal(18,4) = NULL,
+@venda decimal(18,4) = NULL,
+@entrada decimal(18,4) = NULL,
+@saida_almoxarifado decimal(18,4) = NULL,
+@Desperdicio decimal(18,4) = NULL,
+@saida_transf_loja decimal(18,4) = NULL,
+@entrada_transf_loja decimal(18,4) = NULL,
+@Inventario decimal(18,4) = NULL,
+@inventariado decimal(18,4) = NULL
+AS
+INSERT INTO [Folha_Inventario] ([Código Produto], [loja], [inventariado]) VALUES (@Código_Produto, @loja, @inventariado)
+GO
+CREATE PROCEDURE [Folha_Inventario_Insert_Registro_GERAL]
+@data datetime = NULL,
+@loja int = NULL
+AS
+INSERT INTO [Folha_Inventario] ([data], [loja]) VALUES (@data, @loja)
+GO
+CREATE PROCEDURE [Folha_Inventario_Seleciona_Produtos]
+@loja int = NULL
+AS
+SELECT * FROM [Folha_Inventario] WHERE (@loja IS NULL OR [loja] = @loja)
+GO
+CREATE PROCEDURE [Folha_Inventario_Seleciona_ultimo_registro]
+@Código_Produto float = NULL,
+@loja int = NULL
+AS
+SELECT * FROM [Folha_Inventario] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto) AND (@loja IS NULL OR [loja] = @loja)
+GO
+CREATE PROCEDURE [Folha_Inventario_Seleciona_Usa_FLI_Loja]
+@loja int = NULL
+AS
+SELECT * FROM [Folha_Inventario] WHERE (@loja IS NULL OR [loja] = @loja)
+GO
+CREATE PROCEDURE [Folha_Inventario_update_desperdicio]
+@data datetime = NULL,
+@Código_Produto float = NULL,
+@loja int = NULL,
+@Qtde decimal(18,4) = NULL
+AS
+UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+GO
+CREATE PROCEDURE [Folha_Inventario_update_entrada]
+@data datetime = NULL,
+@Código_Produto float = NULL,
+@loja int = NULL,
+@Qtde decimal(18,4) = NULL,
+@Custo_UN decimal(18,4) = NULL
+AS
+UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+GO
+CREATE PROCEDURE [Folha_Inventario_update_entrada_transferencia_loja]
+@data datetime = NULL,
+@Código_Produto float = NULL,
+@loja int = NULL,
+@Qtde decimal(18,4) = NULL
+AS
+UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+GO
+CREATE PROCEDURE [Folha_Inventario_update_inventario]
+@data datetime = NULL,
+@Código_Produto float = NULL,
+@loja int = NULL,
+@Qtde decimal(18,4) = NULL
+AS
+UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+GO
+CREATE PROCEDURE [Folha_Inventario_update_saida_almoxarifado]
+@data datetime = NULL,
+@Código_Produto float = NULL,
+@loja int = NULL,
+@Qtde decimal(18,4) = NULL
+AS
+UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+GO
+CREATE PROCEDURE [Folha_Inventario_update_saida_transferencia_loja]
+@data datetime = NULL,
+@Código_Produto float = NULL,
+@loja int = NULL,
+@Qtde decimal(18,4) = NULL
+AS
+UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+GO
+CREATE PROCEDURE [Folha_Inventario_update_venda]
+@data datetime = NULL,
+@Código_Produto float = NULL,
+@loja int = NULL,
+@Qtde decimal(18,4) = NULL
+AS
+UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+GO
+CREATE PROCEDURE [Formas_Pagamento_Carrega_Grade]
+AS
+SELECT * FROM [Formas de Pagamento]
+GO
+CREATE PROCEDURE [Formas_Pagamento_Deleta_Registro]
+@Codigo decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+DELETE FROM [Formas de Pagamento] WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Conta_Deposito]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida2 decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Numero]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Formas_Pagamento_Inserir]
+@p1 varchar(255) = NULL,
+@ContaDeposito decimal(18,4) = NULL,
+@PlanoContas1 varchar(255) = NULL,
+@PlanoContas2 varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Loja int = NULL
+AS
+INSERT INTO [Formas de Pagamento] ([Loja]) VALUES (@Loja)
+GO
+CREATE PROCEDURE [Formas_Pagamento_Seleciona_Registro]
+@Codigo decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Formas_Pagamento_Seleciona_Registro_Maximo]
+@Loja int = NULL
+AS
+SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Formas_Pagamento_Verifica_Cadastrada]
+@Pagamento varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Fornecedores_Carrega_Grade]
+AS
+SELECT * FROM [Fornecedores]
+GO
+CREATE PROCEDURE [Fornecedores_Delete_Registro]
+@Código_Fornecedor int = NULL
+AS
+DELETE FROM [Fornecedores] WHERE [Código Fornecedor] = @Código_Fornecedor
+GO
+CREATE PROCEDURE [Fornecedores_Filtra_Grade_Codigo]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL
+AS
+SELECT * FROM [Fornecedores]
+GO
+CREATE PROCEDURE [Fornecedores_Filtra_Grade_Numerico]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Fornecedores]
+GO
+CREATE PROCEDURE [Fornecedores_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Fornecedores]
+GO
+CREATE PROCEDURE [Fornecedores_Inserir_Registro]
+@GUID varchar(255) = NULL,
+@Nome_Fornecedor varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Endereço varchar(255) = NULL,
+@Bairro varchar(255) = NULL,
+@Cidade varchar(255) = NULL,
+@Estado varchar(255) = NULL,
+@CEP varchar(255) = NULL,
+@DDI varchar(255) = NULL,
+@País varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@Fax varchar(255) = NULL,
+@e_mail varchar(255) = NULL,
+@Contato varchar(255) = NULL,
+@CNPJ varchar(255) = NULL,
+@Mala_Direta varchar(255) = NULL,
+@Observação varchar(255) = NULL,
+@IE varchar(255) = NULL,
+@www varchar(255) = NULL,
+@Plano1 varchar(255) = NULL,
+@Plano2 varchar(255) = NULL,
+@Cidade2 varchar(255) = NULL,
+@Estado2 varchar(255) = NULL,
+@Numero int = NULL,
+@Complemento varchar(255) = NULL
+AS
+INSERT INTO [Fornecedores] ([Nome Fornecedor], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [e-mail], [Contato], [Mala Direta], [Observação], [www], [Numero], [Complemento]) VALUES (@Nome_Fornecedor, @Endereço, @Bairro, @Cidade, @Estado, @CEP, @DDI, @País, @DDD, @Telefone, @Fax, @e_mail, @Contato, @Mala_Direta, @Observação, @www, @Numero, @Complemento)
+GO
+CREATE PROCEDURE [Fornecedores_Seleciona_Registro]
+@Codigo decimal(18,4) = NULL
+AS
+SELECT * FROM [Fornecedores]
+GO
+CREATE PROCEDURE [Fornecedores_Seleciona_Registro_GUID]
+@Codigo varchar(255) = NULL
+AS
+SELECT * FROM [Fornecedores]
+GO
+CREATE PROCEDURE [Fornecedores_Update_Registro]
+@p1 varchar(255) = NULL,
+@p2 datetime = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Endereço varchar(255) = NULL,
+@Bairro varchar(255) = NULL,
+@Cidade varchar(255) = NULL,
+@Estado varchar(255) = NULL,
+@CEP varchar(255) = NULL,
+@DDI varchar(255) = NULL,
+@País varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@Fax varchar(255) = NULL,
+@e_mail varchar(255) = NULL,
+@Contato varchar(255) = NULL,
+@CNPJ varchar(255) = NULL,
+@Mala_Direta varchar(255) = NULL,
+@Observação varchar(255) = NULL,
+@IE varchar(255) = NULL,
+@www varchar(255) = NULL,
+@Código_Fornecedor int = NULL,
+@Plano1 varchar(255) = NULL,
+@Plano2 varchar(255) = NULL,
+@Cidade2 varchar(255) = NULL,
+@Estado2 varchar(255) = NULL,
+@Numero int = NULL,
+@Complemento varchar(255) = NULL
+AS
+UPDATE [Fornecedores] SET [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @País, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [e-mail] = @e_mail, [Contato] = @Contato, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [www] = @www, [Complemento] = @Complemento WHERE [Código Fornecedor] = @Código_Fornecedor AND [Numero] = @Numero
+GO
+CREATE PROCEDURE [FTP_GravaLog]
+@Tipo_Acao int = NULL,
+@SQL text = NULL,
+@Data_Inicio datetime = NULL,
+@Data_Termino datetime = NULL,
+@SQL2 decimal(18,4) = NULL
+AS
+SELECT * FROM [FTP]
+GO
+CREATE PROCEDURE [FTP_Inserir]
+@SQL text = NULL,
+@SQL2 varchar(255) = NULL,
+@SQL3 varchar(255) = NULL
+AS
+INSERT INTO [FTP] ([SQL]) VALUES (@SQL)
+GO
+CREATE PROCEDURE [Funcionario_Seleciona_Nome]
+@InputDado decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Funcionários] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Funcionarios_Carrega_Grade]
+AS
+SELECT * FROM [Funcionários]
+GO
+CREATE PROCEDURE [Funcionarios_Delete_Registro]
+@Código_Funcionário int = NULL
+AS
+DELETE FROM [Funcionários] WHERE [Código Funcionário] = @Código_Funcionário
+GO
+CREATE PROCEDURE [Funcionarios_Filtra_Grade_Codigo]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Funcionários] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Funcionarios_Filtra_Grade_Numerico]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Funcionários] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Funcionarios_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Funcionários]
+GO
+CREATE PROCEDURE [Funcionarios_Inserir_Registro_01_26]
+@p1 varchar(255) = NULL,
+@STR varchar(255) = NULL,
+@STR2 varchar(255) = NULL,
+@STR3 varchar(255) = NULL,
+@STR4 varchar(255) = NULL,
+@STR5 varchar(255) = NULL,
+@STR6 varchar(255) = NULL,
+@STR7 varchar(255) = NULL,
+@STR8 varchar(255) = NULL,
+@STR9 varchar(255) = NULL,
+@STR10 varchar(255) = NULL,
+@STR11 varchar(255) = NULL,
+@STR12 varchar(255) = NULL,
+@STR13 varchar(255) = NULL,
+@STR14 varchar(255) = NULL,
+@STR15 varchar(255) = NULL,
+@STR16 varchar(255) = NULL,
+@STR17 varchar(255) = NULL,
+@STR18 varchar(255) = NULL,
+@STR19 varchar(255) = NULL,
+@STR20 varchar(255) = NULL,
+@STR21 varchar(255) = NULL,
+@STR22 varchar(255) = NULL,
+@STR23 varchar(255) = NULL,
+@STR24 varchar(255) = NULL,
+@ChkPerfil bit = NULL,
+@STR25 varchar(255) = NULL,
+@STR26 varchar(255) = NULL,
+@STR27 varchar(255) = NULL,
+@STR28 varchar(255) = NULL,
+@STR29 varchar(255) = NULL,
+@STR30 varchar(255) = NULL,
+@Agente decimal(18,4) = NULL
+AS
+INSERT INTO [Funcionários] ([Agente]) VALUES (@Agente)
+GO
+CREATE PROCEDURE [Funcionarios_Seleciona_Registro]
+@Codigo float = NULL
+AS
+SELECT * FROM [Funcionários] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+GO
+CREATE PROCEDURE [Funcionarios_Seleciona_Usuario]
+@Codigo_Funcionario_1 int = NULL,
+@Loja_2 int = NULL
+AS
+SELECT * FROM [Funcionários] WHERE (@Codigo_Funcionario_1 IS NULL OR [Código Funcionário] = @Codigo_Funcionario_1) AND (@Loja_2 IS NULL OR [Loja] = @Loja_2)
+GO
+CREATE PROCEDURE [Funcionarios_Update_Registro_01_26]
+@p1 varchar(255) = NULL,
+@p2 datetime = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Endereço varchar(255) = NULL,
+@Bairro varchar(255) = NULL,
+@Cidade varchar(255) = NULL,
+@Estado varchar(255) = NULL,
+@CEP varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@Carteira_Profissional varchar(255) = NULL,
+@CPF varchar(255) = NULL,
+@Setor varchar(255) = NULL,
+@Cargo varchar(255) = NULL,
+@RG varchar(255) = NULL,
+@Data_Nascimento datetime = NULL,
+@Data_Admissão datetime = NULL,
+@Data_Demissão datetime = NULL,
+@Habilitado bit = NULL,
+@Observação varchar(255) = NULL,
+@Comissão varchar(255) = NULL,
+@Tablita bit = NULL,
+@MaoTouch varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@Código_Funcionário int = NULL,
+@Loja int = NULL,
+@Perfil decimal(18,4) = NULL,
+@Perfil2 decimal(18,4) = NULL,
+@Repique varchar(255) = NULL,
+@Cidade2 decimal(18,4) = NULL,
+@Estado2 decimal(18,4) = NULL,
+@Numero int = NULL,
+@Complemento varchar(255) = NULL,
+@Agente decimal(18,4) = NULL
+AS
+UPDATE [Funcionários] SET [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [Telefone] = @Telefone, [Carteira Profissional] = @Carteira_Profissional, [CPF] = @CPF, [Setor] = @Setor, [Cargo] = @Cargo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Data Admissão] = @Data_Admissão, [Data Demissão] = @Data_Demissão, [Habilitado] = @Habilitado, [Observação] = @Observação, [Comissão] = @Comissão, [Tablita] = @Tablita, [DDD] = @DDD, [Perfil] = @Perfil, [Repique] = @Repique, [Complemento] = @Complemento, [Agente] = @Agente WHERE [Código Funcionário] = @Código_Funcionário AND [Loja] = @Loja AND [Numero] = @Numero
+GO
+CREATE PROCEDURE [Funcionarios_Verifica_Codigo_Existente]
+@Código_Funcionário int = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Funcionários] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Funcionarios_Verifica_Senha]
+@Código_Funcionário int = NULL
+AS
+SELECT * FROM [Funcionários] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário)
+GO
+CREATE PROCEDURE [FuncionariosAcessoDelete]
+@Código_Funcionário int = NULL,
+@GetRowCellDisplayText varchar(255) = NULL
+AS
+SELECT * FROM [Funcionários Acesso] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário)
+GO
+CREATE PROCEDURE [FuncionariosAcessoDeleteTodos]
+@Código_Funcionário int = NULL
+AS
+SELECT * FROM [Funcionários Acesso] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário)
+GO
+CREATE PROCEDURE [FuncionariosAcessoInsert]
+@p1 varchar(255) = NULL,
+@Tela varchar(255) = NULL,
+@Modulo varchar(255) = NULL,
+@Incluir bit = NULL,
+@Gravar bit = NULL,
+@Excluir bit = NULL,
+@Visualizar bit = NULL,
+@Operador varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Funcionários Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [FuncionariosAcessoLojaDelete]
+AS
+SELECT * FROM [Funcionários Acesso]
+GO
+CREATE PROCEDURE [FuncionariosAcessoLojaInsert]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Funcionários Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [FuncionariosAcessoSelect]
+@codigoUsuario decimal(18,4) = NULL,
+@Tela varchar(255) = NULL,
+@ClassesSelleRioNet decimal(18,4) = NULL,
+@RETAGUARDA varchar(255) = NULL
+AS
+SELECT * FROM [Funcionários Acesso]
+GO
+CREATE PROCEDURE [FuncionariosCadastroTelasSelect]
+AS
+SELECT * FROM [Funcionarios Cadastro Telas]
+GO
+CREATE PROCEDURE [GECF_Comandos_Insert]
+@p1 varchar(255) = NULL,
+@NumeroCodigo varchar(255) = NULL,
+@DayHour datetime = NULL,
+@Servidor varchar(255) = NULL,
+@Nº_Cupom int = NULL,
+@Conn varchar(255) = NULL,
+@Finalizado bit = NULL,
+@TEF bit = NULL,
+@CV bit = NULL,
+@Conta bit = NULL,
+@TipoTEF varchar(255) = NULL,
+@Vinculado bit = NULL,
+@NomeGerencial varchar(255) = NULL,
+@recebimentoIniciadoNaComanda bit = NULL,
+@guidVendaGravar varchar(255) = NULL,
+@tefPorDll bit = NULL
+AS
+INSERT INTO [G-ECF Comandos] ([Nº Cupom], [Finalizado]) VALUES (@Nº_Cupom, @Finalizado)
+GO
+CREATE PROCEDURE [GECF_Dados_Insert]
+@p1 varchar(255) = NULL,
+@vlrValor decimal(18,4) = NULL,
+@Codigo decimal(18,4) = NULL,
+@Código_Produto float = NULL,
+@Tributo varchar(255) = NULL,
+@Imposto decimal(18,4) = NULL,
+@Preco decimal(18,4) = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Contador decimal(18,4) = NULL,
+@Um3 bit = NULL,
+@Cancelado bit = NULL,
+@Desconto decimal(18,4) = NULL,
+@TEF bit = NULL,
+@cpfSocioTorcedor decimal(18,4) = NULL,
+@descontoSocioTorcedor decimal(18,4) = NULL,
+@codProdutoPai decimal(18,4) = NULL,
+@dataVenda datetime = NULL,
+@precoOriginal decimal(18,4) = NULL
+AS
+INSERT INTO [G-ECF Dados] ([Código Produto]) VALUES (@Código_Produto)
+GO
+CREATE PROCEDURE [GECF_Pagamentos_Insert]
+@p1 varchar(255) = NULL,
+@vlrDinheiro decimal(18,4) = NULL,
+@vlrCheque decimal(18,4) = NULL,
+@vlrCartao decimal(18,4) = NULL,
+@vlrTicket decimal(18,4) = NULL,
+@vlrCV decimal(18,4) = NULL,
+@vlrAssinada decimal(18,4) = NULL,
+@vlrCortesia decimal(18,4) = NULL,
+@vlrAcresDesc decimal(18,4) = NULL,
+@Acrescimo decimal(18,4) = NULL,
+@CPF varchar(255) = NULL,
+@TelaTP varchar(255) = NULL,
+@vlrMesa decimal(18,4) = NULL,
+@TextoROD varchar(255) = NULL
+AS
+INSERT INTO [G-ECF Pagamentos] ([Acrescimo], [CPF]) VALUES (@Acrescimo, @CPF)
+GO
+CREATE PROCEDURE [Gera_Cartoes_Encerra_Pedido]
+AS
+SELECT * FROM [pedido]
+GO
+CREATE PROCEDURE [getCombosEstoque]
+@p1 varchar(255) = NULL
+AS
+SELECT * FROM [Estoque]
+GO
+CREATE PROCEDURE [GetCombosItensPorCombo]
+@p1 varchar(255) = NULL
+AS
+SELECT * FROM [Combo]
+GO
+CREATE PROCEDURE [GetProdutosAdicionais]
+@p1 decimal(18,4) = NULL,
+@Contador int = NULL,
+@IsAdcional bit = NULL
+AS
+SELECT * FROM [Adicionais] WHERE (@Contador IS NULL OR [Contador] = @Contador)
+GO
+CREATE PROCEDURE [Giro_Mesas_Inserir]
+@p1 varchar(255) = NULL,
+@Data_Caixa datetime = NULL,
+@Periodo decimal(18,4) = NULL,
+@Caixa decimal(18,4) = NULL,
+@Mesa int = NULL,
+@Cupom decimal(18,4) = NULL,
+@Faturamento varchar(255) = NULL,
+@Gravar_em_Moviment bit = NULL,
+@guidVendaGravar varchar(255) = NULL
+AS
+INSERT INTO [Giro de Mesas] ([Data Caixa], [Mesa], [Faturamento]) VALUES (@Data_Caixa, @Mesa, @Faturamento)
+GO
+CREATE PROCEDURE [Grupo_Subgrupo_Carrega_Grade]
+AS
+SELECT * FROM [Grupo Subgrupo]
+GO
+CREATE PROCEDURE [Grupo_Subgrupo_Delete_Registro]
+@Código int = NULL
+AS
+DELETE FROM [Grupo Subgrupo] WHERE [Código] = @Código
+GO
+CREATE PROCEDURE [Grupo_Subgrupo_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Grupo Subgrupo]
+GO
+CREATE PROCEDURE [Grupo_Subgrupo_Seleciona_Registro]
+@Código int = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Grupo Subgrupo] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Grupo_Subgrupo_Seleciona_Registro_GUID]
+@Código int = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Grupo Subgrupo] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Grupo_Subgrupo_Update_Registro]
+@p1 varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@p3 datetime = NULL,
+@Grupo varchar(255) = NULL,
+@SUBGRUPO varchar(255) = NULL,
+@Código int = NULL,
+@Loja int = NULL,
+@Exibir bit = NULL,
+@Ordem int = NULL,
+@Pedido_Completo decimal(18,4) = NULL,
+@CodigoFase int = NULL
+AS
+UPDATE [Grupo Subgrupo] SET [Grupo] = @Grupo, [Ordem] = @Ordem, [Pedido Completo] = @Pedido_Completo WHERE [Código] = @Código AND [Loja] = @Loja AND [CodigoFase] = @CodigoFase
+GO
+CREATE PROCEDURE [Imprime_Monitor_Insert]
+@p1 varchar(255) = NULL,
+@item_Produto varchar(255) = NULL,
+@item_Quantidade decimal(18,4) = NULL,
+@item_Condimento varchar(255) = NULL,
+@Cupom_Balcao decimal(18,4) = NULL,
+@Quantidade_Produzida decimal(18,4) = NULL,
+@item_Local varchar(255) = NULL,
+@item_Apagado bit = NULL,
+@m_Esa decimal(18,4) = NULL,
+@Entregar_Mesa int = NULL,
+@Cupom_Entrega decimal(18,4) = NULL,
+@Retirada_Balcao bit = NULL,
+@Nome_Balcao varchar(255) = NULL,
+@item_Um3 bit = NULL,
+@item_Count decimal(18,4) = NULL,
+@Frm_Venda varchar(255) = NULL,
+@item_Cancelado bit = NULL,
+@guid_Venda_Gravar varchar(255) = NULL
+AS
+INSERT INTO [Imprime Monitor] ([item Produto], [item Quantidade], [item Condimento], [Cupom Balcao], [Quantidade Produzida], [item Local], [item Apagado], [m Esa], [Entregar Mesa], [Cupom Entrega], [Retirada Balcao], [Nome Balcao], [item Um3], [item Count], [Frm Venda], [item Cancelado], [guid Venda Gravar]) VALUES (@item_Produto, @item_Quantidade, @item_Condimento, @Cupom_Balcao, @Quantidade_Produzida, @item_Local, @item_Apagado, @m_Esa, @Entregar_Mesa, @Cupom_Entrega, @Retirada_Balcao, @Nome_Balcao, @item_Um3, @item_Count, @Frm_Venda, @item_Cancelado, @guid_Venda_Gravar)
+GO
+CREATE PROCEDURE [Imprime_Monitor_Select]
+AS
+SELECT * FROM [Imprime Monitor]
+GO
+CREATE PROCEDURE [Imprime_Monitor_Select_Produtos]
+@p1 varchar(255) = NULL,
+@terminal int = NULL,
+@View_Setor_BAR varchar(255) = NULL,
+@View_Setor_COPA varchar(255) = NULL,
+@View_Setor_COPA_2 varchar(255) = NULL,
+@View_Setor_COPA_3 varchar(255) = NULL,
+@View_Setor_COZINHA varchar(255) = NULL,
+@View_Setor_NENHUM varchar(255) = NULL,
+@loja int = NULL,
+@p10 bit = NULL,
+@View_Setor_COPA_4 varchar(255) = NULL,
+@View_Setor_COPA_5 varchar(255) = NULL,
+@View_Setor_COPA_6 varchar(255) = NULL,
+@View_Setor_COPA_7 varchar(255) = NULL,
+@View_Setor_COPA_8 varchar(255) = NULL,
+@View_Setor_COPA_9 varchar(255) = NULL,
+@View_Setor_COPA_10 varchar(255) = NULL,
+@Imp_Obs bit = NULL,
+@Imp_Agrup bit = NULL
+AS
+SELECT * FROM [Imprime Monitor] WHERE (@loja IS NULL OR [loja] = @loja)
+GO
+CREATE PROCEDURE [Imprime_Monitor_Update]
+@p1 varchar(255) = NULL,
+@produto varchar(255) = NULL,
+@observação varchar(255) = NULL,
+@deleta bit = NULL,
+@contador int = NULL
+AS
+UPDATE [Imprime Monitor] SET [produto] = @produto, [observação] = @observação, [deleta] = @deleta WHERE [contador] = @contador
+GO
+CREATE PROCEDURE [IntegracaoPedidosOnline_Carrega_Grade]
+AS
+SELECT * FROM [IntegracaoPedidosOnline]
+GO
+CREATE PROCEDURE [IntegracaoPedidosOnline_Delete_Registro]
+@Codigo decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+DELETE FROM [IntegracaoPedidosOnline] WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [IntegracaoPedidosOnline_Filtra_Grade_Numerico]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [IntegracaoPedidosOnline] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [IntegracaoPedidosOnline_Inserir_Registro]
+@p1 varchar(255) = NULL,
+@NomeIntegracao varchar(255) = NULL,
+@GerarContasAPagar bit = NULL,
+@TipoComissao varchar(255) = NULL,
+@Comissao decimal(18,4) = NULL,
+@DiaMesFechamentoFatura int = NULL,
+@DiaMesVencimento int = NULL,
+@null varchar(255) = NULL,
+@null2 varchar(255) = NULL,
+@null3 varchar(255) = NULL,
+@null4 varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Loja int = NULL,
+@Plano1 varchar(255) = NULL,
+@Plano2 varchar(255) = NULL
+AS
+INSERT INTO [IntegracaoPedidosOnline] ([NomeIntegracao], [GerarContasAPagar], [TipoComissao], [Comissao], [DiaMesFechamentoFatura], [DiaMesVencimento], [Loja]) VALUES (@NomeIntegracao, @GerarContasAPagar, @TipoComissao, @Comissao, @DiaMesFechamentoFatura, @DiaMesVencimento, @Loja)
+GO
+CREATE PROCEDURE [IntegracaoPedidosOnline_Seleciona_Registro]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [IntegracaoPedidosOnline] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [IntegracaoPedidosOnline_Update_Registro]
+@p1 varchar(255) = NULL,
+@NomeIntegracao varchar(255) = NULL,
+@GerarContasAPagar bit = NULL,
+@TipoComissao varchar(255) = NULL,
+@Comissao decimal(18,4) = NULL,
+@DiaMesFechamentoFatura int = NULL,
+@DiaMesVencimento int = NULL,
+@null varchar(255) = NULL,
+@null2 varchar(255) = NULL,
+@null3 varchar(255) = NULL,
+@null4 varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Loja int = NULL,
+@Plano1 varchar(255) = NULL,
+@Plano2 varchar(255) = NULL
+AS
+UPDATE [IntegracaoPedidosOnline] SET [NomeIntegracao] = @NomeIntegracao, [GerarContasAPagar] = @GerarContasAPagar, [TipoComissao] = @TipoComissao, [Comissao] = @Comissao, [DiaMesFechamentoFatura] = @DiaMesFechamentoFatura, [DiaMesVencimento] = @DiaMesVencimento WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [Inventario_Fechamento_Carrega_Grade]
+AS
+SELECT * FROM [Inventario]
+GO
+CREATE PROCEDURE [Inventario_Insert]
+@p1 varchar(255) = NULL,
+@Produto varchar(255) = NULL,
+@ContadaQTDE decimal(18,4) = NULL,
+@AtualQTDE decimal(18,4) = NULL,
+@DiferencaQTDE decimal(18,4) = NULL,
+@Valor decimal(18,4) = NULL,
+@Operador varchar(255) = NULL,
+@Cotacao datetime = NULL,
+@Operacao varchar(255) = NULL,
+@Loja int = NULL,
+@Código_Inventario int = NULL,
+@Motivo varchar(255) = NULL,
+@Estoque decimal(18,4) = NULL,
+@Preço decimal(18,4) = NULL,
+@Fator decimal(18,4) = NULL,
+@Operacao2 datetime = NULL,
+@Unidade varchar(255) = NULL
+AS
+INSERT INTO [Inventario] ([Produto], [Valor], [Operador], [Loja], [Código Inventario], [Motivo], [Estoque], [Unidade]) VALUES (@Produto, @Valor, @Operador, @Loja, @Código_Inventario, @Motivo, @Estoque, @Unidade)
+GO
+CREATE PROCEDURE [Inventario_Insert_contagem]
+@p1 varchar(255) = NULL,
+@Produto varchar(255) = NULL,
+@ContadaQTDE decimal(18,4) = NULL,
+@AtualQTDE decimal(18,4) = NULL,
+@DiferencaQTDE decimal(18,4) = NULL,
+@Valor decimal(18,4) = NULL,
+@Operador varchar(255) = NULL,
+@Cotacao datetime = NULL,
+@Operacao varchar(255) = NULL,
+@Loja int = NULL,
+@NomeInventario varchar(255) = NULL,
+@Motivo varchar(255) = NULL,
+@Estoque decimal(18,4) = NULL,
+@Preço decimal(18,4) = NULL,
+@Fator decimal(18,4) = NULL,
+@Operacao2 datetime = NULL,
+@Unidade varchar(255) = NULL,
+@UNDCompra bit = NULL
+AS
+INSERT INTO [Inventario] ([Produto], [Valor], [Operador], [Loja], [Motivo], [Estoque], [Unidade]) VALUES (@Produto, @Valor, @Operador, @Loja, @Motivo, @Estoque, @Unidade)
+GO
+CREATE PROCEDURE [Inventario_Mensal_SPED]
+@data_ref datetime = NULL,
+@continua varchar(255) = NULL,
+@CaixaNumero decimal(18,4) = NULL
+AS
+SELECT * FROM [Inventario]
+GO
+CREATE PROCEDURE [InventarioGeraNumero]
+@NewGuid varchar(255) = NULL
+AS
+SELECT * FROM [Inventario]
+GO
+CREATE PROCEDURE [ItensHappyHour_AtualizaDisponivel]
+@CodigoProduto varchar(255) = NULL,
+@flgEntradaSaida varchar(255) = NULL,
+@Qtde varchar(255) = NULL,
+@ContadorUnicoPai varchar(255) = NULL,
+@ContadorUnicoFilho varchar(255) = NULL,
+@Mesa int = NULL
+AS
+SELECT * FROM [itenshappyhour] WHERE (@Mesa IS NULL OR [MESA] = @Mesa)
+GO
+CREATE PROCEDURE [ItensHappyHour_DeleteF8]
+AS
+SELECT * FROM [itenshappyhour]
+GO
+CREATE PROCEDURE [ItensHappyHour_Select]
+@Mesa int = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [itenshappyhour] WHERE (@Mesa IS NULL OR [MESA] = @Mesa)
+GO
+CREATE PROCEDURE [ItensHappyHour_ZeraQuantidade]
+@Mesa int = NULL
+AS
+SELECT * FROM [itenshappyhour] WHERE (@Mesa IS NULL OR [MESA] = @Mesa)
+GO
+CREATE PROCEDURE [Limpa_Caixa_Aberto]
+AS
+DELETE FROM [Caixa]
+GO
+CREATE PROCEDURE [Limpa_Contas_Fechadas]
+AS
+DELETE FROM [Contas Fechadas]
+GO
+CREATE PROCEDURE [Lista_Classificacao_Pontos_Franquia]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Pontos Franquia]
+GO
+CREATE PROCEDURE [Livro_Caixa_Carrega_Grade]
+@NomeConta decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Livro_Caixa_Compensar]
+@p1 varchar(255) = NULL,
+@Código_Conta int = NULL,
+@Loja int = NULL,
+@Compensar bit = NULL
+AS
+SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Livro_Caixa_Data_Maxima]
+@Código_Conta int = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Livro_Caixa_Deleta_Registro]
+@p1 varchar(255) = NULL,
+@Código_Conta int = NULL,
+@Loja int = NULL,
+@Deletado decimal(18,4) = NULL,
+@OperadorDel varchar(255) = NULL,
+@DataDel datetime = NULL,
+@MotivoDel varchar(255) = NULL
+AS
+DELETE FROM [Livro Caixa] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [Deletado] = @Deletado
+GO
+CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Data]
+@cBoxPesquisa varchar(255) = NULL,
+@VData datetime = NULL,
+@VData2 datetime = NULL,
+@NomeConta decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Numero]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL,
+@NomeConta decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@NomeConta decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Livro_Caixa_Inserir]
+@p1 varchar(255) = NULL,
+@Lancamento varchar(255) = NULL,
+@Emissao datetime = NULL,
+@Entrada decimal(18,4) = NULL,
+@Saida bit = NULL,
+@Saldo decimal(18,4) = NULL,
+@p7 varchar(255) = NULL,
+@Cheque varchar(255) = NULL,
+@Número_Documento int = NULL,
+@Extorno bit = NULL,
+@Operador varchar(255) = NULL,
+@Código_Conta int = NULL,
+@Histórico1 varchar(255) = NULL,
+@Histórico2 varchar(255) = NULL,
+@Histórico3 varchar(255) = NULL,
+@NumeroDocumento varchar(255) = NULL,
+@CodigoContabil decimal(18,4) = NULL,
+@DescricaoContabil varchar(255) = NULL,
+@Loja int = NULL,
+@PlanoContas1 varchar(255) = NULL,
+@PlanoContas2 varchar(255) = NULL,
+@Código_Barras float = NULL,
+@Compensado decimal(18,4) = NULL,
+@Valor_Original decimal(18,4) = NULL,
+@Fornecedor varchar(255) = NULL,
+@Transfere varchar(255) = NULL,
+@Controle varchar(255) = NULL,
+@N_Controle_Recebimento int = NULL,
+@Automático varchar(255) = NULL,
+@Multiplo bit = NULL,
+@NGuid varchar(255) = NULL,
+@p32 datetime = NULL,
+@EmissaoNovo datetime = NULL
+AS
+INSERT INTO [Livro Caixa] ([Entrada], [Saida], [Saldo], [Cheque], [Número Documento], [Código Conta], [Histórico1], [Histórico2], [Histórico3], [Loja], [Código Barras], [Compensado], [Valor Original], [Fornecedor], [Transfere], [N Controle Recebimento], [Automático]) VALUES (@Entrada, @Saida, @Saldo, @Cheque, @Número_Documento, @Código_Conta, @Histórico1, @Histórico2, @Histórico3, @Loja, @Código_Barras, @Compensado, @Valor_Original, @Fornecedor, @Transfere, @N_Controle_Recebimento, @Automático)
+GO
+CREATE PROCEDURE [Livro_Caixa_Recalcula_Saldo]
+@p1 varchar(255) = NULL,
+@Código_Conta int = NULL,
+@Loja int = NULL,
+@ValorDiferenca decimal(18,4) = NULL
+AS
+SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Livro_Caixa_Seleciona_Lojas]
+AS
+SELECT * FROM [Livro Caixa]
+GO
+CREATE PROCEDURE [Livro_Caixa_Seleciona_Registro]
+@p1 varchar(255) = NULL,
+@Código_Conta int = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Livro_Caixa_Seleciona_Registro_Maximo]
+@NomeConta decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Livro_Caixa_Seleciona_Saldo]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Livro_Caixa_Seleciona_Saldo_Limite_Entrada_Saida]
+@NomeConta decimal(18,4) = NULL
+AS
+SELECT * FROM [Livro Caixa]
+GO
+CREATE PROCEDURE [Livro_Caixa_Update]
+@p1 varchar(255) = NULL,
+@Código_Conta int = NULL,
+@Loja int = NULL,
+@Data_Emissão datetime = NULL,
+@Entrada decimal(18,4) = NULL,
+@Saida bit = NULL,
+@p7 varchar(255) = NULL,
+@Cheque varchar(255) = NULL,
+@Número_Documento int = NULL,
+@Extorno bit = NULL,
+@Operador varchar(255) = NULL,
+@Histórico1 varchar(255) = NULL,
+@Histórico2 varchar(255) = NULL,
+@Histórico3 varchar(255) = NULL,
+@NumeroDocumento varchar(255) = NULL,
+@CodigoContabil decimal(18,4) = NULL,
+@DescricaoContabil varchar(255) = NULL,
+@PlanoContas1 varchar(255) = NULL,
+@PlanoContas2 varchar(255) = NULL,
+@Código_Barras float = NULL,
+@Compensado decimal(18,4) = NULL,
+@Valor_Original decimal(18,4) = NULL,
+@Fornecedor varchar(255) = NULL,
+@p24 datetime = NULL,
+@EmissaoNova datetime = NULL
+AS
+UPDATE [Livro Caixa] SET [Data Emissão] = @Data_Emissão, [Entrada] = @Entrada, [Saida] = @Saida, [Cheque] = @Cheque, [Histórico1] = @Histórico1, [Histórico2] = @Histórico2, [Histórico3] = @Histórico3, [Compensado] = @Compensado, [Valor Original] = @Valor_Original, [Fornecedor] = @Fornecedor WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [Número Documento] = @Número_Documento AND [Código Barras] = @Código_Barras
+GO
+CREATE PROCEDURE [Livro_Caixa_Verifica_Automatico]
+@Controle varchar(255) = NULL,
+@Código_Conta int = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Livro Caixa] WHERE (@Controle IS NULL OR [Controle] = @Controle) AND (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Livro_Caixa_Verifica_Data_Superior]
+@p1 varchar(255) = NULL,
+@Loja int = NULL,
+@Atual datetime = NULL
+AS
+SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [LivrosFiscais_Insert]
+@p1 varchar(255) = NULL,
+@p2 varchar(255) = NULL,
+@NumeroCaixa varchar(255) = NULL,
+@Space varchar(255) = NULL,
+@Nº_Serie_ECF varchar(255) = NULL,
+@iSomaReducoes varchar(255) = NULL,
+@DaUltimaReducao varchar(255) = NULL,
+@Space2 varchar(255) = NULL,
+@NumeroReducoes varchar(255) = NULL,
+@Space3 varchar(255) = NULL,
+@Space4 varchar(255) = NULL,
+@Space5 varchar(255) = NULL,
+@TG_Anterior decimal(18,4) = NULL,
+@DaUltimaReducao2 decimal(18,4) = NULL,
+@DaUltimaReducao3 decimal(18,4) = NULL,
+@DaUltimaReducao4 decimal(18,4) = NULL,
+@DaUltimaReducao5 decimal(18,4) = NULL,
+@ValorISS decimal(18,4) = NULL,
+@DaUltimaReducao6 decimal(18,4) = NULL,
+@dSomaSE_GT decimal(18,4) = NULL,
+@BASE_ICMS_Z decimal(18,4) = NULL,
+@BASE_ICMS_Z2 decimal(18,4) = NULL,
+@BASE_ICMS_Z3 decimal(18,4) = NULL,
+@Space6 varchar(255) = NULL,
+@Aliquotas_Z decimal(18,4) = NULL,
+@Aliquotas_Z2 decimal(18,4) = NULL,
+@Aliquotas_Z3 decimal(18,4) = NULL,
+@Aliquotas_Z4 decimal(18,4) = NULL,
+@Aliquotas_Z5 decimal(18,4) = NULL,
+@Aliquotas_Z6 decimal(18,4) = NULL,
+@Aliquotas_Z7 decimal(18,4) = NULL,
+@Aliquotas_Z8 decimal(18,4) = NULL,
+@Space7 varchar(255) = NULL,
+@BASE_ICMS_Z4 decimal(18,4) = NULL,
+@BASE_ICMS_Z5 decimal(18,4) = NULL,
+@BASE_ICMS_Z6 decimal(18,4) = NULL,
+@BASE_ICMS_Z7 decimal(18,4) = NULL,
+@BASE_ICMS_Z8 decimal(18,4) = NULL,
+@BASE_ICMS_Z9 decimal(18,4) = NULL,
+@BASE_ICMS_Z10 decimal(18,4) = NULL,
+@BASE_ICMS_Z11 decimal(18,4) = NULL,
+@Space8 varchar(255) = NULL,
+@BASE_ICMS_Z12 decimal(18,4) = NULL,
+@BASE_ICMS_Z13 decimal(18,4) = NULL,
+@BASE_ICMS_Z14 decimal(18,4) = NULL,
+@BASE_ICMS_Z15 decimal(18,4) = NULL,
+@BASE_ICMS_Z16 decimal(18,4) = NULL,
+@BASE_ICMS_Z17 decimal(18,4) = NULL,
+@BASE_ICMS_Z18 decimal(18,4) = NULL,
+@BASE_ICMS_Z19 decimal(18,4) = NULL,
+@Space9 varchar(255) = NULL,
+@p52 bit = NULL,
+@EmitirLeituraMensal bit = NULL,
+@Loja int = NULL,
+@Nº_Caixa int = NULL,
+@p56 bit = NULL,
+@p57 datetime = NULL,
+@Operador varchar(255) = NULL,
+@Manual bit = NULL,
+@p60 bit = NULL,
+@p61 bit = NULL,
+@ModoSistema bit = NULL
+AS
+INSERT INTO [Livros Fiscais] ([Nº Serie ECF], [EmitirLeituraMensal], [Loja], [Nº Caixa]) VALUES (@Nº_Serie_ECF, @EmitirLeituraMensal, @Loja, @Nº_Caixa)
+GO
+CREATE PROCEDURE [Lojas_Carrega_Grade]
+AS
+SELECT * FROM [Lojas]
+GO
+CREATE PROCEDURE [Lojas_Delete_Registro]
+AS
+DELETE FROM [Lojas]
+GO
+CREATE PROCEDURE [Lojas_Filtra_Grade_Codigo]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL
+AS
+SELECT * FROM [Lojas]
+GO
+CREATE PROCEDURE [Lojas_Filtra_Grade_Numerico]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Lojas]
+GO
+CREATE PROCEDURE [Lojas_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Lojas]
+GO
+CREATE PROCEDURE [Lojas_Inserir_Registro_01_24]
+@p1 varchar(255) = NULL,
+@NOME_LOJA varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Taxa_Franquia varchar(255) = NULL,
+@Taxa_Propaganda varchar(255) = NULL,
+@Endereço varchar(255) = NULL,
+@Bairro varchar(255) = NULL,
+@Cidade varchar(255) = NULL,
+@Estado varchar(255) = NULL,
+@CEP varchar(255) = NULL,
+@DDI varchar(255) = NULL,
+@País varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@Fax varchar(255) = NULL,
+@CNPJ varchar(255) = NULL,
+@IE varchar(255) = NULL,
+@IM varchar(255) = NULL,
+@Contato varchar(255) = NULL,
+@E_mail varchar(255) = NULL,
+@Observação varchar(255) = NULL,
+@Webservice varchar(255) = NULL,
+@Numero int = NULL,
+@Complemento varchar(255) = NULL,
+@Razão_Social varchar(255) = NULL,
+@Ambiente varchar(255) = NULL,
+@Metragem varchar(255) = NULL,
+@Data_Abertura datetime = NULL,
+@Vencimento_Contrato varchar(255) = NULL,
+@Cidade2 decimal(18,4) = NULL,
+@Estado2 decimal(18,4) = NULL,
+@SelectedIndex decimal(18,4) = NULL,
+@usa_fli bit = NULL,
+@MODELO varchar(255) = NULL,
+@AREA varchar(255) = NULL,
+@Contabilista varchar(255) = NULL,
+@NFe_Num_Serie varchar(255) = NULL,
+@NFe_Num_Atual_NF varchar(255) = NULL,
+@x01cbNFe_Certificado varchar(255) = NULL
+AS
+INSERT INTO [Lojas] ([NOME LOJA], [Taxa Franquia], [Taxa Propaganda], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [CNPJ], [Contato], [E-mail], [Observação], [Numero], [Complemento], [Razão Social], [Ambiente], [Metragem], [Data Abertura], [Vencimento Contrato], [usa_fli], [MODELO], [AREA]) VALUES (@NOME_LOJA, @Taxa_Franquia, @Taxa_Propaganda, @Endereço, @Bairro, @Cidade, @Estado, @CEP, @DDI, @País, @DDD, @Telefone, @Fax, @CNPJ, @Contato, @E_mail, @Observação, @Numero, @Complemento, @Razão_Social, @Ambiente, @Metragem, @Data_Abertura, @Vencimento_Contrato, @usa_fli, @MODELO, @AREA)
+GO
+CREATE PROCEDURE [LOJAS_Listar]
+@Código_Loja int = NULL
+AS
+SELECT * FROM [Lojas] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [Lojas_Seleciona_Ambiente]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Lojas]
+GO
+CREATE PROCEDURE [Lojas_Seleciona_Registro]
+AS
+SELECT * FROM [Lojas]
+GO
+CREATE PROCEDURE [Lojas_Update_Registro_01_24]
+@p1 varchar(255) = NULL,
+@NOME_LOJA varchar(255) = NULL,
+@p3 datetime = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Taxa_Franquia varchar(255) = NULL,
+@Taxa_Propaganda varchar(255) = NULL,
+@Endereço varchar(255) = NULL,
+@Bairro varchar(255) = NULL,
+@Cidade varchar(255) = NULL,
+@Estado varchar(255) = NULL,
+@CEP varchar(255) = NULL,
+@DDI varchar(255) = NULL,
+@País varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@Fax varchar(255) = NULL,
+@CNPJ varchar(255) = NULL,
+@IE varchar(255) = NULL,
+@IM varchar(255) = NULL,
+@Contato varchar(255) = NULL,
+@E_mail varchar(255) = NULL,
+@Observação varchar(255) = NULL,
+@Webservice varchar(255) = NULL,
+@Numero int = NULL,
+@Complemento varchar(255) = NULL,
+@Razão_Social varchar(255) = NULL,
+@Ambiente varchar(255) = NULL,
+@Metragem varchar(255) = NULL,
+@Data_Abertura datetime = NULL,
+@Vencimento_Contrato varchar(255) = NULL,
+@Cidade2 decimal(18,4) = NULL,
+@Estado2 decimal(18,4) = NULL,
+@SelectedIndex decimal(18,4) = NULL,
+@usa_fli bit = NULL,
+@MODELO varchar(255) = NULL,
+@AREA varchar(255) = NULL,
+@Contabilista varchar(255) = NULL,
+@NFe_Num_Serie varchar(255) = NULL,
+@NFe_Num_Atual_NF varchar(255) = NULL,
+@NFe_Certificado varchar(255) = NULL
+AS
+UPDATE [Lojas] SET [NOME LOJA] = @NOME_LOJA, [Taxa Franquia] = @Taxa_Franquia, [Taxa Propaganda] = @Taxa_Propaganda, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @País, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [CNPJ] = @CNPJ, [Contato] = @Contato, [E-mail] = @E_mail, [Observação] = @Observação, [Complemento] = @Complemento, [Razão Social] = @Razão_Social, [Ambiente] = @Ambiente, [Metragem] = @Metragem, [Data Abertura] = @Data_Abertura, [Vencimento Contrato] = @Vencimento_Contrato, [usa_fli] = @usa_fli, [MODELO] = @MODELO, [AREA] = @AREA WHERE [Numero] = @Numero
+GO
+CREATE PROCEDURE [Lojas_Verifica_Codigo_Existente]
+@Loja int = NULL
+AS
+SELECT * FROM [Lojas] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [LojasSelecionaRelatorios]
+AS
+SELECT * FROM [Lojas]
+GO
+CREATE PROCEDURE [Mapa_Resumo_Delete]
+AS
+DELETE FROM [Mapa Resumo]
+GO
+CREATE PROCEDURE [Mapa_Resumo_Filter]
+@p1 varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL,
+@p3 varchar(255) = NULL,
+@p4 varchar(255) = NULL,
+@Código_Loja int = NULL
+AS
+SELECT * FROM [Mapa Resumo] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [Mapa_Resumo_Insert]
+@p1 varchar(255) = NULL,
+@Nº_Serie_ECF varchar(255) = NULL,
+@MF_Adicional varchar(255) = NULL,
+@Tipo_ECF int = NULL,
+@Marca_ECF varchar(255) = NULL,
+@Modelo_ECF varchar(255) = NULL,
+@VersaoSB varchar(255) = NULL,
+@HoraSB varchar(255) = NULL
+AS
+INSERT INTO [Mapa Resumo] ([Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF]) VALUES (@Nº_Serie_ECF, @MF_Adicional, @Tipo_ECF, @Marca_ECF, @Modelo_ECF)
+GO
+CREATE PROCEDURE [Mapa_Resumo_Select]
+AS
+SELECT * FROM [Mapa Resumo]
+GO
+CREATE PROCEDURE [Mapa_Resumo_Select_Um]
+@Codigo varchar(255) = NULL,
+@p2 bit = NULL
+AS
+SELECT * FROM [Mapa Resumo]
+GO
+CREATE PROCEDURE [MapaMesaSelecionaUltimoPedido]
+AS
+SELECT * FROM [pedido]
+GO
+CREATE PROCEDURE [MapaResumo_DeletarDuplicados]
+@Function varchar(255) = NULL
+AS
+SELECT * FROM [Mapa Resumo]
+GO
+CREATE PROCEDURE [MesasAgrupadasSelect]
+@Mesa_Agrupada_1 varchar(255) = NULL
+AS
+SELECT * FROM [Mesas Agrupadas]
+GO
+CREATE PROCEDURE [MIX_MODELO_LOJA_Alinhar]
+@GetRowCellDisplayText varchar(255) = NULL
+AS
+SELECT * FROM [MIX_MODELO_LOJA]
+GO
+CREATE PROCEDURE [MIX_MODELO_LOJA_Excluir]
+@Código_Loja int = NULL,
+@COD_LOJA varchar(255) = NULL,
+@ID_MIX varchar(255) = NULL,
+@GRUPO varchar(255) = NULL,
+@SUBGRUPO varchar(255) = NULL,
+@CODPRODUTO float = NULL
+AS
+DELETE FROM [MIX_MODELO_LOJA] WHERE [Código Loja] = @Código_Loja AND [Código Produto] = @CODPRODUTO
+GO
+CREATE PROCEDURE [MIX_MODELO_LOJA_Inserir]
+@Código_Loja int = NULL,
+@COD_LOJA varchar(255) = NULL,
+@ID_MIX varchar(255) = NULL,
+@GRUPO varchar(255) = NULL,
+@SUBGRUPO varchar(255) = NULL,
+@CODPRODUTO float = NULL
+AS
+INSERT INTO [MIX_MODELO_LOJA] ([Código Loja], [Código Produto]) VALUES (@Código_Loja, @CODPRODUTO)
+GO
+CREATE PROCEDURE [MIX_MODELO_LOJA_Limpar]
+@Código_Loja int = NULL,
+@COD_LOJA varchar(255) = NULL,
+@COD_MODELO varchar(255) = NULL
+AS
+SELECT * FROM [MIX_MODELO_LOJA] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja) AND (@COD_MODELO IS NULL OR [CODIGO_MODELO] = @COD_MODELO)
+GO
+CREATE PROCEDURE [MIX_MODELO_LOJA_Listar]
+@Código_Loja int = NULL,
+@COD_LOJA varchar(255) = NULL
+AS
+SELECT * FROM [MIX_MODELO_LOJA] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [MIX_MODELO_LOJA_Replicar]
+@Código_Loja int = NULL,
+@COD_LOJA varchar(255) = NULL,
+@COD_LOJA_REPLICADA varchar(255) = NULL
+AS
+SELECT * FROM [MIX_MODELO_LOJA] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [Modelo_Loja_Carrega_Grade]
+AS
+SELECT * FROM [Modelo_Loja]
+GO
+CREATE PROCEDURE [Modelo_Loja_Delete]
+@Codigo int = NULL
+AS
+DELETE FROM [Modelo_Loja] WHERE [Codigo] = @Codigo
+GO
+CREATE PROCEDURE [Modelo_Loja_Filtra_Grade]
+@p1 varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Modelo_Loja]
+GO
+CREATE PROCEDURE [Modelo_Loja_Seleciona_Modelo]
+AS
+SELECT * FROM [Modelo_Loja]
+GO
+CREATE PROCEDURE [Modelo_Loja_Seleciona_NOME]
+AS
+SELECT * FROM [Modelo_Loja]
+GO
+CREATE PROCEDURE [Modelo_Loja_Seleciona_Registro]
+@Codigo int = NULL
+AS
+SELECT * FROM [Modelo_Loja] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+GO
+CREATE PROCEDURE [MODELO_LOJA_SELECT]
+AS
+SELECT * FROM [Modelo_Loja]
+GO
+CREATE PROCEDURE [Modo_Preparo_Insert]
+@CodigoComposto decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+INSERT INTO [Modo Preparo] ([Loja]) VALUES (@Loja)
+GO
+CREATE PROCEDURE [Modo_Preparo_Select]
+@Codigo decimal(18,4) = NULL
+AS
+SELECT * FROM [Modo Preparo]
+GO
+CREATE PROCEDURE [Monitor_Numero_ID]
+AS
+SELECT * FROM [Monitor]
+GO
+CREATE PROCEDURE [Monitor_Numero_ID_GuidVenda]
+AS
+SELECT * FROM [Monitor]
+GO
+CREATE PROCEDURE [Motivos_Cancelamento_Carrega_Grade]
+AS
+SELECT * FROM [Motivos Cancelamento]
+GO
+CREATE PROCEDURE [Motivos_Cancelamento_Delete_Registro]
+@Código_Cancelamento int = NULL
+AS
+DELETE FROM [Motivos Cancelamento] WHERE [Código Cancelamento] = @Código_Cancelamento
+GO
+CREATE PROCEDURE [Motivos_Cancelamento_Filtra_Grade_Numerico]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL
+AS
+SELECT * FROM [Motivos Cancelamento]
+GO
+CREATE PROCEDURE [Motivos_Cancelamento_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Motivos Cancelamento]
+GO
+CREATE PROCEDURE [Motivos_Cancelamento_Seleciona_Registro]
+@Codigo decimal(18,4) = NULL
+AS
+SELECT * FROM [Motivos Cancelamento]
+GO
+CREATE PROCEDURE [Motivos_Cancelamento_Seleciona_Registro_GUID]
+@Codigo varchar(255) = NULL
+AS
+SELECT * FROM [Motivos Cancelamento]
+GO
+CREATE PROCEDURE [Motivos_Pontos_Franquia_Carrega_Grade]
+AS
+SELECT * FROM [Motivos Pontos Franquia]
+GO
+CREATE PROCEDURE [Motivos_Pontos_Franquia_Delete_Registro]
+AS
+DELETE FROM [Motivos Pontos Franquia]
+GO
+CREATE PROCEDURE [Motivos_Pontos_Franquia_Filtra_Grade_Numero]
+@c_Box_Pesquisa varchar(255) = NULL,
+@Busca_Rapida decimal(18,4) = NULL
+AS
+SELECT * FROM [Motivos Pontos Franquia]
+GO
+CREATE PROCEDURE [Motivos_Pontos_Franquia_Filtra_Grade_Texto]
+@c_Box_Pesquisa varchar(255) = NULL,
+@Busca_Rapida decimal(18,4) = NULL
+AS
+SELECT * FROM [Motivos Pontos Franquia]
+GO
+CREATE PROCEDURE [Motivos_Pontos_Franquia_Inserir_Registro]
+@p1 varchar(255) = NULL,
+@Config_Usuario_Nome varchar(255) = NULL,
+@Nome_Motivo varchar(255) = NULL,
+@Qtde_Pontos decimal(18,4) = NULL
+AS
+INSERT INTO [Motivos Pontos Franquia] ([Config Usuario Nome], [Nome Motivo], [Qtde Pontos]) VALUES (@Config_Usuario_Nome, @Nome_Motivo, @Qtde_Pontos)
+GO
+CREATE PROCEDURE [Motivos_Pontos_Franquia_Seleciona_Registro]
+@Codigo float = NULL,
+@Maximo bit = NULL
+AS
+SELECT * FROM [Motivos Pontos Franquia] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+GO
+CREATE PROCEDURE [Movimentacao_Cancela_F8]
+@p1 varchar(255) = NULL,
+@Terminal int = NULL,
+@p3 bit = NULL
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Movimentacao_Desencerra_Pedido]
+@p1 decimal(18,4) = NULL,
+@Terminal int = NULL,
+@Impresso bit = NULL
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Movimentacao_Seleciona_Agrupada_Principal]
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Movimentacao_Seleciona_Cancela_F8_ECFR]
+@arzMesa decimal(18,4) = NULL,
+@p2 varchar(255) = NULL
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Movimentacao_Seleciona_Maximo_Contador_Inteiros]
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Movimentacao_Tem_Movimento]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [MovimentaçãoEncerraPedido]
+@Mesa_1 int = NULL,
+@Terminal_2 int = NULL
+AS
+SELECT * FROM [Movimentação] WHERE (@Mesa_1 IS NULL OR [MESA] = @Mesa_1)
+GO
+CREATE PROCEDURE [MovimentaçãoEntregarMesa]
+@MESA int = NULL,
+@Terminal int = NULL,
+@MesaEntrega decimal(18,4) = NULL
+AS
+SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
+GO
+CREATE PROCEDURE [MovimentaçãoProdutosFiscal_Select_GECF]
+@NSU_GECF decimal(18,4) = NULL,
+@ordenacaoProdutos decimal(18,4) = NULL,
+@loja int = NULL
+AS
+SELECT * FROM [Movimentação] WHERE (@loja IS NULL OR [loja] = @loja)
+GO
+CREATE PROCEDURE [MovimentaçãoProdutosFiscal_Select_Mesa]
+@MESA int = NULL,
+@p2 decimal(18,4) = NULL,
+@ClassesSelleRioNet varchar(255) = NULL
+AS
+SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
+GO
+CREATE PROCEDURE [MovimentaçãoSelecionaProdutoComandaX64]
+@MESA int = NULL
+AS
+SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
+GO
+CREATE PROCEDURE [MovimentaçãoSelecionaProdutoLista]
+@p1 varchar(255) = NULL,
+@p2 decimal(18,4) = NULL,
+@loja int = NULL
+AS
+SELECT * FROM [Movimentação] WHERE (@loja IS NULL OR [loja] = @loja)
+GO
+CREATE PROCEDURE [MovimentaçãoSelecionaTudoMesa]
+@MESA int = NULL
+AS
+SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
+GO
+CREATE PROCEDURE [NFE_Gera_Proximo_Numero]
+AS
+SELECT * FROM [NFe]
+GO
+CREATE PROCEDURE [NFe_InserirClienteZero]
+@Nome_Cliente varchar(255) = NULL
+AS
+SELECT * FROM [NFe]
+GO
+CREATE PROCEDURE [NFe_LISTAR_ITENS_PAGAMENTO]
+AS
+SELECT * FROM [NFe]
+GO
+CREATE PROCEDURE [NFE_ObterCuponsParaReferenciar]
+@DataInicial varchar(255) = NULL,
+@DataFinal varchar(255) = NULL,
+@CodigoCliente int = NULL,
+@COO int = NULL,
+@CpfCnpj varchar(255) = NULL
+AS
+SELECT * FROM [NFe] WHERE (@CodigoCliente IS NULL OR [Código Cliente] = @CodigoCliente)
+GO
+CREATE PROCEDURE [NFE_ObterItensCompletosCuponsParaReferenciar]
+@NumeroCupom varchar(255) = NULL,
+@DataMovimento varchar(255) = NULL
+AS
+SELECT * FROM [NFe]
+GO
+CREATE PROCEDURE [NFE_ObterItensCuponsParaReferenciar]
+@NumeroCupom varchar(255) = NULL,
+@DataMovimento varchar(255) = NULL
+AS
+SELECT * FROM [NFe]
+GO
+CREATE PROCEDURE [NFe_Referenciada_Insert]
+@numeroNfeOriginal bigint = NULL,
+@dataNfeEmitida datetime = NULL,
+@codigoFornecedor int = NULL,
+@numeroNfeReferenciada bigint = NULL,
+@dataNfeReferenciada datetime = NULL,
+@tipoOperacaoNfeReferenciada bit = NULL,
+@emitenteNfeReferenciada bit = NULL,
+@codigoModeloNfeReferenciada varchar(255) = NULL,
+@serieNfeReferenciada varchar(255) = NULL,
+@subserieNfeReferenciada varchar(255) = NULL,
+@loja int = NULL,
+@ChaveAcesso varchar(255) = NULL,
+@GuidNFe varchar(50) = NULL,
+@numeroCaixa int = NULL,
+@GuidVenda varchar(50) = NULL
+AS
+INSERT INTO [NFe] ([numeroNfeOriginal], [dataNfeEmitida], [Fornecedor], [numeroNfeReferenciada], [dataNfeReferenciada], [tipoOperacaoNfeReferenciada], [emitenteNfeReferenciada], [codigoModeloNfeReferenciada], [serieNfeReferenciada], [subserieNfeReferenciada], [Loja], [ChaveAcesso], [GuidNfe], [numeroCaixa], [GuidVenda]) VALUES (@numeroNfeOriginal, @dataNfeEmitida, @codigoFornecedor, @numeroNfeReferenciada, @dataNfeReferenciada, @tipoOperacaoNfeReferenciada, @emitenteNfeReferenciada, @codigoModeloNfeReferenciada, @serieNfeReferenciada, @subserieNfeReferenciada, @loja, @ChaveAcesso, @GuidNFe, @numeroCaixa, @GuidVenda)
+GO
+CREATE PROCEDURE [Observacoes_Carrega_Grade]
+AS
+SELECT * FROM [Observações]
+GO
+CREATE PROCEDURE [Observacoes_Carrega_Grade_Subgrupos]
+AS
+SELECT * FROM [Observações]
+GO
+CREATE PROCEDURE [Observacoes_Carrega_Lista]
+AS
+SELECT * FROM [Observações]
+GO
+CREATE PROCEDURE [Observacoes_Carrega_Lista_Subgrupo]
+@SubgrupoSelect varchar(255) = NULL
+AS
+SELECT * FROM [Observações]
+GO
+CREATE PROCEDURE [Observacoes_Delete_Registro]
+@Código_Observação int = NULL
+AS
+DELETE FROM [Observações] WHERE [Código Observação] = @Código_Observação
+GO
+CREATE PROCEDURE [Observacoes_Filtra_Grade_Numerico]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL
+AS
+SELECT * FROM [Observações]
+GO
+CREATE PROCEDURE [Observacoes_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Observações]
+GO
+CREATE PROCEDURE [Observacoes_Inserir_Subgrupo]
+@p1 varchar(255) = NULL,
+@Subgrupo varchar(255) = NULL
+AS
+INSERT INTO [Observações] ([Subgrupo]) VALUES (@Subgrupo)
+GO
+CREATE PROCEDURE [Observacoes_Seleciona_Registo]
+@Código int = NULL
+AS
+SELECT * FROM [Observações] WHERE (@Código IS NULL OR [Código] = @Código)
+GO
+CREATE PROCEDURE [Observacoes_Verifica_Codigo_Existente]
+@Código_Observação int = NULL
+AS
+SELECT * FROM [Observações] WHERE (@Código_Observação IS NULL OR [Código Observação] = @Código_Observação)
+GO
+CREATE PROCEDURE [Observacoes_Verifica_Subgrupo_Cadastrado]
+@p1 varchar(255) = NULL,
+@Subgrupos varchar(255) = NULL
+AS
+SELECT * FROM [Observações]
+GO
+CREATE PROCEDURE [Operacao_Central_Entrega_Delete]
+@p1 varchar(255) = NULL,
+@NumeroLoja decimal(18,4) = NULL,
+@SaidaEntregador bit = NULL,
+@SaidaCancelamento bit = NULL,
+@RetiradaCancelamento bit = NULL,
+@BloqueiaPedido bit = NULL,
+@Pedido_Bloqueado bit = NULL,
+@Pedido_Nao_Bloqueado bit = NULL,
+@Pedido_Expedido decimal(18,4) = NULL,
+@PedidoDesbloqueia bit = NULL
+AS
+DELETE FROM [Operacao Central de Entrega] WHERE [Pedido Bloqueado] = @Pedido_Bloqueado AND [Pedido Nao Bloqueado] = @Pedido_Nao_Bloqueado AND [Pedido Expedido] = @Pedido_Expedido
+GO
+CREATE PROCEDURE [Operacao_Central_Entrega_Insert]
+@p1 varchar(255) = NULL,
+@NumeroLoja decimal(18,4) = NULL,
+@SaidaEntregador bit = NULL,
+@SaidaCancelamento bit = NULL,
+@RetiradaCancelamento bit = NULL,
+@BloqueiaPedido bit = NULL,
+@Pedido_Bloqueado bit = NULL,
+@Pedido_Nao_Bloqueado bit = NULL,
+@Pedido_Expedido decimal(18,4) = NULL,
+@PedidoDesbloqueia bit = NULL
+AS
+INSERT INTO [Operacao Central de Entrega] ([Pedido Bloqueado], [Pedido Nao Bloqueado], [Pedido Expedido]) VALUES (@Pedido_Bloqueado, @Pedido_Nao_Bloqueado, @Pedido_Expedido)
+GO
+CREATE PROCEDURE [ORCAMENTO_Excluir_Item]
+@p1 varchar(255) = NULL,
+@lst_Produto decimal(18,4) = NULL
+AS
+DELETE FROM [ORCAMENTO] WHERE [lst Produto] = @lst_Produto
+GO
+CREATE PROCEDURE [ORCAMENTO_Inserir]
+@p1 varchar(255) = NULL,
+@Orcamento_Atual varchar(255) = NULL,
+@Config_Usuario_Nome varchar(255) = NULL,
+@OrcamentoAtual varchar(255) = NULL,
+@OrcamentoAtual2 varchar(255) = NULL
+AS
+INSERT INTO [ORCAMENTO] ([Orcamento Atual], [Config Usuario Nome]) VALUES (@Orcamento_Atual, @Config_Usuario_Nome)
+GO
+CREATE PROCEDURE [ORCAMENTO_Inserir_Item]
+@p1 varchar(255) = NULL,
+@Orcamento_Atual varchar(255) = NULL,
+@Codigo_Produto float = NULL,
+@Item_Atual decimal(18,4) = NULL,
+@Valor_Desconto decimal(18,4) = NULL,
+@ItemAtual decimal(18,4) = NULL,
+@Config_Usuario_Nome varchar(255) = NULL,
+@ItemAtual2 decimal(18,4) = NULL,
+@Desconto_Socio_Torcedor decimal(18,4) = NULL,
+@OrcamentoAtual varchar(255) = NULL
+AS
+INSERT INTO [ORCAMENTO] ([Orcamento Atual], [Codigo Produto], [Item Atual], [Valor Desconto], [Config Usuario Nome], [Desconto Socio Torcedor]) VALUES (@Orcamento_Atual, @Codigo_Produto, @Item_Atual, @Valor_Desconto, @Config_Usuario_Nome, @Desconto_Socio_Torcedor)
+GO
+CREATE PROCEDURE [ORCAMENTO_Listar]
+@ID_ORCAMENTO int = NULL,
+@LOJA int = NULL
+AS
+SELECT * FROM [ORCAMENTO] WHERE (@ID_ORCAMENTO IS NULL OR [ID_ORCAMENTO] = @ID_ORCAMENTO) AND (@LOJA IS NULL OR [LOJA] = @LOJA)
+GO
+CREATE PROCEDURE [ORCAMENTO_TOTAIS]
+@p1 varchar(255) = NULL,
+@Código_Loja int = NULL
+AS
+SELECT * FROM [ORCAMENTO] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [P_AtualizarDadosProduto]
+@codigoProduto float = NULL,
+@codigoNCM varchar(255) = NULL
+AS
+SELECT * FROM [Produto] WHERE (@codigoProduto IS NULL OR [Código Produto] = @codigoProduto)
+GO
+CREATE PROCEDURE [P_Inserir_EcfLogLocal]
+@AcrescimoSubtotal decimal(18,4) = NULL,
+@BCICMS decimal(18,4) = NULL,
+@Frete decimal(18,4) = NULL,
+@DescontoSubtotal decimal(18,4) = NULL,
+@Cod_Inf_Compl varchar(255) = NULL,
+@Desc_Obs_Vinculada varchar(255) = NULL,
+@codigo_cliente bigint = NULL,
+@codigo_fornecedor int = NULL,
+@CPF_CNPJ varchar(255) = NULL,
+@loja_cliente int = NULL,
+@Nat_OP varchar(255) = NULL,
+@COO bigint = NULL,
+@Num_Serie_NF varchar(255) = NULL,
+@Cancelado varchar(255) = NULL,
+@CancelamentoAcrescimo decimal(18,4) = NULL,
+@CCF bigint = NULL,
+@CDC int = NULL,
+@chave_nfe varchar(255) = NULL,
+@CNFM bit = NULL,
+@CupomFiscal bit = NULL,
+@DataCaixa datetime = NULL,
+@DataMovimento datetime = NULL,
+@Data_HoraEmissao datetime = NULL,
+@Emitido bit = NULL,
+@flgRateioRealizado bit = NULL,
+@GNF bigint = NULL,
+@GravaremMoviment bit = NULL,
+@GRG bigint = NULL,
+@GuidNfe varchar(50) = NULL,
+@Justificativa_Cancelamento varchar(255) = NULL,
+@NFe bit = NULL,
+@NCaixa int = NULL,
+@NECF int = NULL,
+@NFechamento float = NULL,
+@NLoja int = NULL,
+@NSerieECF varchar(255) = NULL,
+@NomeAdquirente varchar(255) = NULL,
+@nomeSetorVenda varchar(255) = NULL,
+@Num_Cupom float = NULL,
+@OrdemAplicacaoDesconto_Acrescimo varchar(255) = NULL,
+@PED bit = NULL,
+@Período int = NULL,
+@Protocolo_NFe varchar(255) = NULL,
+@Seguro decimal(18,4) = NULL,
+@Sangria bit = NULL,
+@SimboloReferente varchar(255) = NULL,
+@SubtotalDocumento decimal(18,4) = NULL,
+@Suprimento bit = NULL,
+@TaxaServico decimal(18,4) = NULL,
+@Tipo_Emissao bit = NULL,
+@TipoAcrescimo varchar(255) = NULL,
+@TipoDesconto varchar(255) = NULL,
+@TipoNota int = NULL,
+@TotalDocumento decimal(18,4) = NULL,
+@ValorCOFINS decimal(18,4) = NULL,
+@ValorICMS decimal(18,4) = NULL,
+@ValorPIS decimal(18,4) = NULL,
+@Tipo_Destinatario int = NULL,
+@Loja_Destinatario int = NULL,
+@Dinheiro decimal(18,4) = NULL,
+@Cheque decimal(18,4) = NULL,
+@Cartao decimal(18,4) = NULL,
+@Ticket decimal(18,4) = NULL,
+@ContraVale decimal(18,4) = NULL,
+@Assinada decimal(18,4) = NULL,
+@Cortesia decimal(18,4) = NULL,
+@GuidVenda varchar(50) = NULL
+AS
+INSERT INTO [ECF Log Local] ([Acrescimo Subtotal], [BCICMS], [Frete], [DESCONTO SUBTOTAL], [Cod_Inf_Compl], [Desc_Obs_Vinculada], [codigo_cliente], [codigo_fornecedor], [CPF/CNPJ], [loja_cliente], [Nat_OP], [coo], [Num_Serie_NF], [Cancelado], [CancelamentoAcrescimo], [CCF], [CDC], [chave_nfe], [cnfm], [cupom fiscal], [DataCaixa], [DATA MOVIMENTO], [Data/Hora Emissao], [Emitido], [flgRateioRealizado], [GNF], [GravaremMoviment], [GRG], [GuidNFe], [Justificativa_Cancelamento], [nf-e], [nº caixa], [Nº ECF], [NFechamento], [Nº Loja], [Nº Serie ECF], [NomeAdquirente], [nomeSetorVenda], [num_cupom], [OrdemAplicacaoDesconto_Acrescimo], [PED], [Período], [Protocolo_NFe], [Seguro], [Sangria], [SimboloReferente], [SUBTOTAL DOCUMENTO], [Suprimento], [TaxaServico], [Tipo_Emissao], [TipoAcrescimo], [TipoDesconto], [TipoNota], [Total Documento], [ValorCOFINS], [ValorICMS], [ValorPIS], [Tipo_Destinatario], [Loja_Destinatario], [Dinheiro], [Cheque], [Cartao], [Ticket], [ContraVale], [Assinada], [Cortesia], [GuidVenda]) VALUES (@AcrescimoSubtotal, @BCICMS, @Frete, @DescontoSubtotal, @Cod_Inf_Compl, @Desc_Obs_Vinculada, @codigo_cliente, @codigo_fornecedor, @CPF_CNPJ, @loja_cliente, @Nat_OP, @COO, @Num_Serie_NF, @Cancelado, @CancelamentoAcrescimo, @CCF, @CDC, @chave_nfe, @CNFM, @CupomFiscal, @DataCaixa, @DataMovimento, @Data_HoraEmissao, @Emitido, @flgRateioRealizado, @GNF, @GravaremMoviment, @GRG, @GuidNfe, @Justificativa_Cancelamento, @NFe, @NCaixa, @NECF, @NFechamento, @NLoja, @NSerieECF, @NomeAdquirente, @nomeSetorVenda, @Num_Cupom, @OrdemAplicacaoDesconto_Acrescimo, @PED, @Período, @Protocolo_NFe, @Seguro, @Sangria, @SimboloReferente, @SubtotalDocumento, @Suprimento, @TaxaServico, @Tipo_Emissao, @TipoAcrescimo, @TipoDesconto, @TipoNota, @TotalDocumento, @ValorCOFINS, @ValorICMS, @ValorPIS, @Tipo_Destinatario, @Loja_Destinatario, @Dinheiro, @Cheque, @Cartao, @Ticket, @ContraVale, @Assinada, @Cortesia, @GuidVenda)
+GO
+CREATE PROCEDURE [Pagamento_Seleciona_Cartoes_Credito]
+@ConsumacaoServico decimal(18,4) = NULL,
+@p2 varchar(255) = NULL
+AS
+SELECT * FROM [Cartões Crédito]
+GO
+CREATE PROCEDURE [Pagamento_Seleciona_Tickets]
+@ConfigLoja decimal(18,4) = NULL,
+@CodigoCartaoTicket decimal(18,4) = NULL
+AS
+SELECT * FROM [Tickets]
+GO
+CREATE PROCEDURE [Pedido_Compra_Busca_NF]
+@p1 varchar(255) = NULL,
+@SerieNF varchar(255) = NULL,
+@FornNF varchar(255) = NULL,
+@Pedido decimal(18,4) = NULL
+AS
+SELECT * FROM [pedido]
+GO
+CREATE PROCEDURE [Pedido_Compra_Edita]
+@p1 varchar(255) = NULL,
+@Loja int = NULL,
+@Entrega datetime = NULL,
+@Fornecedor varchar(255) = NULL,
+@NUMERO_NF int = NULL,
+@Emissao datetime = NULL,
+@codFornecedor decimal(18,4) = NULL,
+@FornCNPJ varchar(255) = NULL,
+@FornIE varchar(255) = NULL,
+@FornUF varchar(255) = NULL,
+@p11 varchar(255) = NULL,
+@p12 varchar(255) = NULL,
+@p13 varchar(255) = NULL,
+@ModeloNF varchar(255) = NULL,
+@SerieNF varchar(255) = NULL,
+@Frete decimal(18,4) = NULL,
+@Transportadora varchar(255) = NULL,
+@TranspCNPJ varchar(255) = NULL,
+@TranspUF varchar(255) = NULL,
+@Placa varchar(255) = NULL,
+@ModeloNF2 varchar(255) = NULL
+AS
+SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@NUMERO_NF IS NULL OR [NUMERO_NF] = @NUMERO_NF)
+GO
+CREATE PROCEDURE [PEDIDO_EXCLUIR_ITEM]
+@p1 varchar(255) = NULL,
+@Loja int = NULL,
+@LinhaSelecionada decimal(18,4) = NULL,
+@LinhaSelecionada2 decimal(18,4) = NULL,
+@LinhaSelecionada3 decimal(18,4) = NULL,
+@Config_Vendas_Baixar_Estoque_OnLine bit = NULL,
+@LinhaSelecionada4 varchar(255) = NULL
+AS
+DELETE FROM [pedido] WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [PEDIDO_HISTORICO_Listar]
+@codigoPedido varchar(255) = NULL,
+@Código_Loja int = NULL
+AS
+SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [PEDIDO_INSERT]
+@p1 varchar(255) = NULL,
+@Código_Cliente int = NULL,
+@PedidoAtual varchar(255) = NULL,
+@p4 decimal(18,4) = NULL,
+@p5 decimal(18,4) = NULL,
+@datatemp varchar(255) = NULL
+AS
+INSERT INTO [pedido] ([Código Cliente]) VALUES (@Código_Cliente)
+GO
+CREATE PROCEDURE [PEDIDO_ITEM_ESTOQUE]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [pedido_item] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [PEDIDO_ITEM_INSERT]
+@p1 varchar(255) = NULL,
+@PedidoAtual decimal(18,4) = NULL,
+@Código_Produto float = NULL,
+@ItemAtual decimal(18,4) = NULL,
+@DESCONTO_ITEM decimal(18,4) = NULL,
+@DescontoSocioTorcedor decimal(18,4) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@ItemAtual2 decimal(18,4) = NULL,
+@Config_Vendas_Baixar_Estoque_OnLine bit = NULL,
+@BaixaEstoqueOnLine bit = NULL,
+@ItemAtual3 varchar(255) = NULL,
+@PedidoAtual2 varchar(255) = NULL
+AS
+INSERT INTO [pedido_item] ([Código Produto], [DESCONTO_ITEM], [DescontoSocioTorcedor]) VALUES (@Código_Produto, @DESCONTO_ITEM, @DescontoSocioTorcedor)
+GO
+CREATE PROCEDURE [PEDIDO_ITEM_Listar]
+@codigoPedido varchar(255) = NULL,
+@Código_Loja int = NULL,
+@SERVICO varchar(255) = NULL,
+@IDENTIFICADORES varchar(255) = NULL
+AS
+SELECT * FROM [pedido_item] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [PEDIDO_Listar]
+@codigoPedido varchar(255) = NULL,
+@codigoPedido2 varchar(255) = NULL,
+@Código_Loja int = NULL
+AS
+SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [PEDIDO_LISTAR_ITENS_BAIXA_ESTOQUE]
+@p1 varchar(255) = NULL,
+@NumeroFechamento varchar(255) = NULL
+AS
+SELECT * FROM [pedido]
+GO
+CREATE PROCEDURE [PEDIDO_LISTAR_ITENS_PAGAMENTO]
+@Mesa int = NULL
+AS
+SELECT * FROM [pedido] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa)
+GO
+CREATE PROCEDURE [PEDIDO_NF_Inserir]
+@p1 varchar(255) = NULL,
+@Código_Loja int = NULL,
+@NUMERO_NF int = NULL,
+@TipoNota decimal(18,4) = NULL,
+@OPERADOR varchar(255) = NULL,
+@GuidNfe varchar(255) = NULL,
+@null varchar(255) = NULL,
+@GuidVenda varchar(255) = NULL
+AS
+INSERT INTO [pedido_nf] ([Código Loja], [NUMERO_NF], [OPERADOR], [GuidNfe], [GuidVenda]) VALUES (@Código_Loja, @NUMERO_NF, @OPERADOR, @GuidNfe, @GuidVenda)
+GO
+CREATE PROCEDURE [PEDIDO_NF_Listar]
+@codigoPedido varchar(255) = NULL,
+@Código_Loja int = NULL
+AS
+SELECT * FROM [pedido_nf] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [PEDIDO_NUMIDENT_Existe]
+AS
+SELECT * FROM [pedido]
+GO
+CREATE PROCEDURE [PEDIDO_PAGAMENTO_Inserir]
+@p1 varchar(255) = NULL,
+@Código_Loja int = NULL,
+@Forma_Pagamento varchar(255) = NULL,
+@Código_Pagamento int = NULL,
+@Tipo_Cartão varchar(255) = NULL,
+@GuidVenda varchar(255) = NULL
+AS
+INSERT INTO [pedido] ([Código Loja], [Forma Pagamento], [Código Pagamento], [Tipo Cartão], [GuidVenda]) VALUES (@Código_Loja, @Forma_Pagamento, @Código_Pagamento, @Tipo_Cartão, @GuidVenda)
+GO
+CREATE PROCEDURE [PEDIDO_PAGAMENTO_Listar]
+@codigoPedido varchar(255) = NULL,
+@Código_Loja int = NULL
+AS
+SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [PEDIDO_PRODUTOIDENT_DELETE]
+@ID_PEDIDO int = NULL,
+@Loja int = NULL,
+@seqItem decimal(18,4) = NULL,
+@ID_IDENT int = NULL
+AS
+DELETE FROM [pedido] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [Loja] = @Loja AND [ID_IDENT] = @ID_IDENT
+GO
+CREATE PROCEDURE [PEDIDO_PRODUTOIDENT_INSERT]
+@ID_PEDIDO int = NULL,
+@Loja int = NULL,
+@seqItem decimal(18,4) = NULL,
+@ID_IDENT int = NULL,
+@GuidNfe varchar(255) = NULL,
+@GuidVenda varchar(255) = NULL
+AS
+INSERT INTO [pedido] ([ID_PEDIDO], [Loja], [ID_IDENT], [GuidNfe], [GuidVenda]) VALUES (@ID_PEDIDO, @Loja, @ID_IDENT, @GuidNfe, @GuidVenda)
+GO
+CREATE PROCEDURE [PEDIDO_PRODUTOIDENT_SELECT]
+@ID_PEDIDO int = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [pedido] WHERE (@ID_PEDIDO IS NULL OR [ID_PEDIDO] = @ID_PEDIDO) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [PEDIDO_RETORNO_ESTOQUE_BAIXADO]
+@p1 varchar(255) = NULL,
+@Código_Loja int = NULL
+AS
+SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [Pedido_Seleciona_Pontos_Impressao]
+@p1 varchar(255) = NULL,
+@Terminal int = NULL,
+@Cozinha varchar(255) = NULL,
+@Copa varchar(255) = NULL,
+@Copa2 varchar(255) = NULL,
+@Copa3 varchar(255) = NULL,
+@Bar varchar(255) = NULL,
+@Encerrado bit = NULL,
+@Copa4 varchar(255) = NULL,
+@Copa5 varchar(255) = NULL,
+@Copa6 varchar(255) = NULL,
+@Copa7 varchar(255) = NULL,
+@Copa8 varchar(255) = NULL,
+@Copa9 varchar(255) = NULL,
+@Copa10 varchar(255) = NULL
+AS
+SELECT * FROM [pedido]
+GO
+CREATE PROCEDURE [PEDIDO_SUBTOTAIS]
+@codigoPedido varchar(255) = NULL,
+@Código_Loja int = NULL
+AS
+SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [PEDIDO_TOTAIS]
+@p1 varchar(255) = NULL,
+@pedidoLOAD decimal(18,4) = NULL,
+@pedidoLOAD2 bit = NULL,
+@p4 decimal(18,4) = NULL,
+@tipoTaxa varchar(255) = NULL
+AS
+SELECT * FROM [pedido]
+GO
+CREATE PROCEDURE [PEDIDO_TOTAIS_PAGAMENTO]
+@p1 varchar(255) = NULL,
+@Código_Loja int = NULL
+AS
+SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+GO
+CREATE PROCEDURE [PEDIDO_TROCAR_STATUS]
+@p1 varchar(255) = NULL,
+@Código_Loja int = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@STATUS int = NULL,
+@GuidVenda varchar(255) = NULL
+AS
+SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja) AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
+GO
+CREATE PROCEDURE [PedidoEntregueGeraNumero]
+AS
+SELECT * FROM [pedido]
+GO
+CREATE PROCEDURE [PEDIDOITEM_DESCONTO_UPDATE]
+@p1 varchar(255) = NULL,
+@Loja int = NULL,
+@SEQ_ITEM_PEDIDO int = NULL,
+@DESCONTO_PEDIDO decimal(18,4) = NULL
+AS
+UPDATE [pedido_item] SET [SEQ_ITEM_PEDIDO] = @SEQ_ITEM_PEDIDO, [DESCONTO_PEDIDO] = @DESCONTO_PEDIDO WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [PEDIDOITEM_IDENTIFICADOR_DELETE]
+@InputDado varchar(255) = NULL,
+@Código_Loja int = NULL
+AS
+DELETE FROM [PEDIDOITEM_IDENTIFICADOR] WHERE [Código Loja] = @Código_Loja
+GO
+CREATE PROCEDURE [Pedidos_Cancelados_Central_Entrega_Insert]
+@p1 varchar(255) = NULL,
+@Contador decimal(18,4) = NULL,
+@Motivo varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@Loja int = NULL,
+@DtHoraExclusao datetime = NULL,
+@Encerrado bit = NULL,
+@Cupom decimal(18,4) = NULL
+AS
+INSERT INTO [Pedidos Cancelados] ([Loja]) VALUES (@Loja)
+GO
+CREATE PROCEDURE [Pedidos_Compras_Encomendado]
+@CONTADOR varchar(255) = NULL,
+@CONTADOR2 varchar(255) = NULL,
+@Quantidade decimal(18,4) = NULL
+AS
+SELECT * FROM [Pedidos Compras]
+GO
+CREATE PROCEDURE [Pedidos_Compras_Entregues_Insert_01_30]
+@p1 varchar(255) = NULL,
+@DataEntrada datetime = NULL,
+@Data_Pedido datetime = NULL,
+@GridView2 varchar(255) = NULL,
+@ItemQuantidade decimal(18,4) = NULL,
+@Fornecedor varchar(255) = NULL,
+@GridView22 varchar(255) = NULL,
+@GridView23 varchar(255) = NULL,
+@Bonificado decimal(18,4) = NULL,
+@p10 varchar(255) = NULL,
+@itemDesconto decimal(18,4) = NULL,
+@itemAcrescimo decimal(18,4) = NULL,
+@itemFrete decimal(18,4) = NULL,
+@ValorItemICMS decimal(18,4) = NULL,
+@NumeroNotaFiscal decimal(18,4) = NULL,
+@TerminalNumero decimal(18,4) = NULL,
+@Loja int = NULL,
+@p18 decimal(18,4) = NULL,
+@p19 bit = NULL,
+@p20 decimal(18,4) = NULL,
+@GridView24 varchar(255) = NULL,
+@GridView25 varchar(255) = NULL,
+@vVencimento datetime = NULL,
+@Data_Emissão datetime = NULL,
+@ToShortDateString datetime = NULL,
+@ItemCFOP varchar(255) = NULL,
+@ItemCST varchar(255) = NULL,
+@ItemAliquotaICMS decimal(18,4) = NULL,
+@ItemAliquotaIPI decimal(18,4) = NULL,
+@ItemIPI decimal(18,4) = NULL,
+@CodigoFornecedor decimal(18,4) = NULL,
+@CNPJFornecedor varchar(255) = NULL,
+@InscricaoFornecedor varchar(255) = NULL,
+@EstadoFornecedor varchar(255) = NULL,
+@ModeloNota varchar(255) = NULL,
+@SerieNota varchar(255) = NULL,
+@BaseCalculoICMS decimal(18,4) = NULL,
+@BaseCalculoICMSST decimal(18,4) = NULL,
+@ItemICMSST decimal(18,4) = NULL,
+@CustoRateiaProduto varchar(255) = NULL,
+@CustoRateiaProduto2 varchar(255) = NULL,
+@itemSeguro decimal(18,4) = NULL,
+@Frete_por_Conta decimal(18,4) = NULL,
+@Transportadora int = NULL,
+@CNPJTransportadora varchar(255) = NULL,
+@Estado_Transportadora int = NULL,
+@Placa_Veiculo varchar(255) = NULL,
+@xAvulso bit = NULL,
+@xTributoCompra varchar(255) = NULL,
+@RelatorioDRE varchar(255) = NULL,
+@RelatorioDRE2 varchar(255) = NULL,
+@CalculaPercentualProduto varchar(255) = NULL
+AS
+INSERT INTO [Pedidos Compras Entregues] ([Data Pedido], [Fornecedor], [Bonificado], [Loja], [Data Emissão], [Frete por Conta], [Transportadora], [Estado Transportadora], [Placa Veiculo]) VALUES (@Data_Pedido, @Fornecedor, @Bonificado, @Loja, @Data_Emissão, @Frete_por_Conta, @Transportadora, @Estado_Transportadora, @Placa_Veiculo)
+GO
+CREATE PROCEDURE [Pedidos_Entregador_Seleciona]
+@Codigo float = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [pedido] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Pesquisa_Clientes_Numerico]
+@p1 varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Clientes]
+GO
+CREATE PROCEDURE [Pesquisa_Clientes_Texto]
+@p1 varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL,
+@Loja2 decimal(18,4) = NULL
+AS
+SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Plano_Contas_Carrega_Grade]
+AS
+SELECT * FROM [Plano de Contas]
+GO
+CREATE PROCEDURE [Plano_Contas_Delete_Registro]
+AS
+DELETE FROM [Plano de Contas]
+GO
+CREATE PROCEDURE [Plano_Contas_Filtra_Grade_Numerico]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL
+AS
+SELECT * FROM [Plano de Contas]
+GO
+CREATE PROCEDURE [Plano_Contas_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Plano de Contas]
+GO
+CREATE PROCEDURE [Plano_Contas_Inserir_Registro]
+@GUID varchar(255) = NULL,
+@Nome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@p4 decimal(18,4) = NULL,
+@Esperado decimal(18,4) = NULL,
+@Grupo_DRE varchar(255) = NULL
+AS
+INSERT INTO [Plano de Contas] ([Nome], [Operador], [Grupo DRE]) VALUES (@Nome, @Operador, @Grupo_DRE)
+GO
+CREATE PROCEDURE [Plano_Contas_Seleciona_Registro]
+@Codigo decimal(18,4) = NULL
+AS
+SELECT * FROM [Plano de Contas]
+GO
+CREATE PROCEDURE [Plano_Contas_Seleciona_Registro_GUID]
+@Codigo varchar(255) = NULL
+AS
+SELECT * FROM [Plano de Contas]
+GO
+CREATE PROCEDURE [Plano_Contas_Update_Registro]
+@p1 varchar(255) = NULL,
+@p2 datetime = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@txt1ou2 varchar(255) = NULL,
+@Código_Conta int = NULL,
+@Esperado decimal(18,4) = NULL,
+@Grupo_DRE varchar(255) = NULL
+AS
+UPDATE [Plano de Contas] SET [Grupo DRE] = @Grupo_DRE WHERE [Código Conta] = @Código_Conta
+GO
+CREATE PROCEDURE [Poduto_Marketing_Delete]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+DELETE FROM [Poduto Marketing] WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [Poduto_Marketing_Insert]
+@p1 varchar(255) = NULL,
+@Numero_Dia int = NULL,
+@Loja int = NULL
+AS
+INSERT INTO [Poduto Marketing] ([Numero Dia], [Loja]) VALUES (@Numero_Dia, @Loja)
+GO
+CREATE PROCEDURE [Pontos_Franquia_Inserir_Registro]
+@p1 varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@Código_Loja int = NULL,
+@Data datetime = NULL,
+@CodigoMotivo decimal(18,4) = NULL,
+@NomeMotivo varchar(255) = NULL,
+@QtdePontos decimal(18,4) = NULL
+AS
+INSERT INTO [Pontos Franquia] ([Código Loja]) VALUES (@Código_Loja)
+GO
+CREATE PROCEDURE [Portaria_Update_Produto]
+@p1 varchar(255) = NULL,
+@Gerado bit = NULL,
+@DataHora datetime = NULL,
+@Cliente varchar(255) = NULL,
+@Loja_Cliente decimal(18,4) = NULL
+AS
+UPDATE [Produto] SET [Cliente] = @Cliente WHERE [Loja Cliente] = @Loja_Cliente
+GO
+CREATE PROCEDURE [Proc_Rel_24_ListaProduto]
+@ChkExibirnoCardapio bit = NULL,
+@SelecaoLojaC decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Procura_Cartoes_Pagos_Carrega_Grade]
+AS
+SELECT * FROM [Cartões Pagos]
+GO
+CREATE PROCEDURE [Procura_Cartoes_Pagos_Filtra_Grade]
+@p1 varchar(255) = NULL,
+@DigiteAqui decimal(18,4) = NULL,
+@p3 bit = NULL
+AS
+SELECT * FROM [Cartões Pagos]
+GO
+CREATE PROCEDURE [Produto_]
+@TipoTabela varchar(255) = NULL,
+@Loja int = NULL,
+@LojaDestino decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Produto_COFINS_Seleciona]
+@Código int = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
+GO
+CREATE PROCEDURE [Produto_Cortesia_Cliente_Inserir]
+@p1 varchar(255) = NULL,
+@Loja_Cliente decimal(18,4) = NULL,
+@GetRowCellDisplayText varchar(255) = NULL,
+@GetRowCellDisplayText2 varchar(255) = NULL,
+@ConfigDataCaixa datetime = NULL,
+@p6 bit = NULL,
+@ConfigUsuarioNome varchar(255) = NULL
+AS
+INSERT INTO [Produto Cortesia Cliente] ([Loja Cliente]) VALUES (@Loja_Cliente)
+GO
+CREATE PROCEDURE [PRODUTO_IDENTIFICADORES_SELECT]
+@ID_PEDIDO int = NULL,
+@Loja int = NULL,
+@SEQITEM int = NULL
+AS
+SELECT * FROM [Produto] WHERE (@ID_PEDIDO IS NULL OR [ID_PEDIDO] = @ID_PEDIDO) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Produto_IPI_Seleciona]
+@Código int = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
+GO
+CREATE PROCEDURE [PRODUTO_NUMIDENT_MULTISELECT]
+@Loja int = NULL,
+@COD_PRODUTO float = NULL,
+@COD_IDENT int = NULL,
+@ID_PEDIDO varchar(255) = NULL,
+@DESC_PRODUTO varchar(255) = NULL,
+@GRUPO varchar(255) = NULL,
+@SUBGRUPO varchar(255) = NULL,
+@COD_STATUS int = NULL
+AS
+SELECT * FROM [PRODUTO_NUMIDENT] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@COD_PRODUTO IS NULL OR [Código Produto] = @COD_PRODUTO) AND (@COD_IDENT IS NULL OR [COD_IDENT] = @COD_IDENT) AND (@COD_STATUS IS NULL OR [COD_STATUS] = @COD_STATUS)
+GO
+CREATE PROCEDURE [PRODUTO_NUMIDENT_SELECT]
+@Loja int = NULL,
+@COD_PRODUTO float = NULL,
+@COD_IDENT int = NULL,
+@IDENTICO varchar(255) = NULL
+AS
+SELECT * FROM [PRODUTO_NUMIDENT] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@COD_PRODUTO IS NULL OR [Código Produto] = @COD_PRODUTO) AND (@COD_IDENT IS NULL OR [COD_IDENT] = @COD_IDENT)
+GO
+CREATE PROCEDURE [Produto_PIS_COFINS_Copiar_Multiplos]
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produto_PIS_Seleciona]
+@Código int = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
+GO
+CREATE PROCEDURE [Produto_Seleciona_Dados]
+@arzCodigo decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Produto_Seleciona_Dados_Venda]
+@Codigo_Produto_1 float = NULL,
+@Loja_2 int = NULL,
+@IncluirAdicional varchar(255) = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Codigo_Produto_1 IS NULL OR [Código Produto] = @Codigo_Produto_1) AND (@Loja_2 IS NULL OR [Loja] = @Loja_2)
+GO
+CREATE PROCEDURE [Produto_Seleciona_Observacao]
+@mEsa decimal(18,4) = NULL,
+@ItemCondimentoQuer decimal(18,4) = NULL,
+@Código_Produto float = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto)
+GO
+CREATE PROCEDURE [ProdutoHappyHour_Delete]
+@CodProdutoPai int = NULL,
+@CodProdutoHappyHour int = NULL,
+@CodLoja int = NULL
+AS
+DELETE FROM [ProdutoHappyHour] WHERE [CodProdutoPai] = @CodProdutoPai AND [CodProdutoHappyHour] = @CodProdutoHappyHour AND [CodLoja] = @CodLoja
+GO
+CREATE PROCEDURE [ProdutoHappyHour_Insert_Update]
+@CodProdutoPai int = NULL,
+@CodProdutoHappyHour int = NULL,
+@CodLoja int = NULL,
+@SegundaFeira varchar(255) = NULL,
+@TercaFeira varchar(255) = NULL,
+@QuartaFeira varchar(255) = NULL,
+@QuintaFeira varchar(255) = NULL,
+@SextaFeira varchar(255) = NULL,
+@Sabado varchar(255) = NULL,
+@Domingo varchar(255) = NULL,
+@DataInicio datetime = NULL,
+@DataTermino datetime = NULL,
+@PrecoDesconto decimal(18,4) = NULL,
+@DescontoEmPercentual decimal(18,4) = NULL,
+@SomenteUmProduto varchar(255) = NULL,
+@LancarProximoPedido varchar(255) = NULL
+AS
+INSERT INTO [ProdutoHappyHour] ([CodProdutoPai], [CodProdutoHappyHour], [CodLoja], [SegundaFeira], [TercaFeira], [QuartaFeira], [QuintaFeira], [SextaFeira], [Sabado], [Domingo], [DataInicio], [DataTermino], [PrecoDesconto], [DescontoEmPercentual], [SomenteUmProduto], [LancarProximoPedido]) VALUES (@CodProdutoPai, @CodProdutoHappyHour, @CodLoja, @SegundaFeira, @TercaFeira, @QuartaFeira, @QuintaFeira, @SextaFeira, @Sabado, @Domingo, @DataInicio, @DataTermino, @PrecoDesconto, @DescontoEmPercentual, @SomenteUmProduto, @LancarProximoPedido)
+GO
+CREATE PROCEDURE [ProdutoHappyHour_Select]
+@Codigo decimal(18,4) = NULL
+AS
+SELECT * FROM [ProdutoHappyHour]
+GO
+CREATE PROCEDURE [ProdutoHappyHour_SelectALL]
+@CodProdutoPai int = NULL,
+@CodProdutoHappyHour int = NULL,
+@CodLoja int = NULL
+AS
+SELECT * FROM [ProdutoHappyHour]
+GO
+CREATE PROCEDURE [Produtos_Carrega_CFOP]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_CFOP_ENTRADA]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_CFOP_ENTRADA_MERC]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_CodServicoAbrasf]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_CST]
+@p1 decimal(18,4) = NULL,
+@p2 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_CST_COFINS_ENTRADA]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_CST_CONFIS]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_CST_PIS]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_CST_PIS_COFINS_NFE]
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_CST_PIS_ENTRADA]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_Estoque_Auxiliar]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Produtos_Carrega_Grade]
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_Grupos]
+@Loja int = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Produtos_Carrega_IndicadorExigibilidadeISS]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_Lojas]
+@Licenca_Multilojas_QTDE varchar(255) = NULL,
+@Loja int = NULL,
+@ConfigUsuarioCodigo varchar(255) = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Produtos_Carrega_NaturezaOperacaoISSQN]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_NaturezaReceita]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_NCM]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_Subgrupos]
+@Loja int = NULL,
+@p2 varchar(255) = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Produtos_Delete_Registro]
+@Código_Produto float = NULL
+AS
+DELETE FROM [Produto] WHERE [Código Produto] = @Código_Produto
+GO
+CREATE PROCEDURE [Produtos_Desconto_Carrega_Grade]
+@Código_Desconto decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Produtos_Desconto_Deleta_Registro]
+@Código int = NULL,
+@p2 decimal(18,4) = NULL
+AS
+DELETE FROM [Produto] WHERE [Código] = @Código
+GO
+CREATE PROCEDURE [Produtos_Desconto_Inserir]
+@p1 varchar(255) = NULL,
+@Código_Produto float = NULL,
+@Nome_Produto varchar(255) = NULL
+AS
+INSERT INTO [Produto] ([Código Produto], [Nome Produto]) VALUES (@Código_Produto, @Nome_Produto)
+GO
+CREATE PROCEDURE [Produtos_Desconto_Verifica_Cadastrado]
+@Código int = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
+GO
+CREATE PROCEDURE [Produtos_Inserir_Cancelamento]
+@p1 varchar(255) = NULL,
+@Garçom decimal(18,4) = NULL,
+@Código_Produto float = NULL,
+@Nome_Produto varchar(255) = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Preço decimal(18,4) = NULL,
+@DataHora_Pedido datetime = NULL,
+@Comanda varchar(255) = NULL,
+@Situação varchar(255) = NULL,
+@Impresso bit = NULL,
+@Local_Impressão varchar(255) = NULL,
+@Observação varchar(255) = NULL,
+@Período varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@Motivo varchar(255) = NULL,
+@Loja int = NULL,
+@SequenciaMesa decimal(18,4) = NULL,
+@DataHoraExclusao datetime = NULL,
+@Data_Caixa datetime = NULL,
+@Cupom varchar(255) = NULL,
+@TableLocal bit = NULL,
+@ItemCupom decimal(18,4) = NULL,
+@eSocioTorcedor bit = NULL,
+@guidVendaGravar varchar(255) = NULL,
+@null varchar(255) = NULL,
+@GuidNfe varchar(255) = NULL,
+@NumeroSerieECF varchar(255) = NULL,
+@COO varchar(255) = NULL
+AS
+INSERT INTO [Produto] ([Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Comanda], [Situação], [Impresso], [Local Impressão], [Observação], [Período], [Operador], [Loja], [Data Caixa], [Cupom], [GuidNfe], [COO]) VALUES (@Garçom, @Código_Produto, @Nome_Produto, @Quantidade, @Preço, @Comanda, @Situação, @Impresso, @Local_Impressão, @Observação, @Período, @Operador, @Loja, @Data_Caixa, @Cupom, @GuidNfe, @COO)
+GO
+CREATE PROCEDURE [Produtos_Insert_Cancelamento_ECF]
+@p1 varchar(255) = NULL,
+@Código int = NULL,
+@Produto varchar(255) = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Preço decimal(18,4) = NULL,
+@HoraExclusao datetime = NULL,
+@Delivery bit = NULL,
+@Nº_Cupom_Entrega int = NULL,
+@guidVendaGravar varchar(255) = NULL
+AS
+INSERT INTO [Produto] ([Código], [Produto], [Quantidade], [Preço], [Nº Cupom Entrega]) VALUES (@Código, @Produto, @Quantidade, @Preço, @Nº_Cupom_Entrega)
+GO
+CREATE PROCEDURE [Produtos_Pesquisa_Numerica]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Produtos_Pesquisa_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Produtos_Seleciona_Registro]
+@Código int = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Produtos_Verifica_Codigo_Existente]
+@Código_Produto float = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto) AND (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Recebimento_Calcula_Servico_Individual]
+AS
+SELECT * FROM [Recebimentos]
+GO
+CREATE PROCEDURE [Recebimento_Deleta_Cartao_Gerado]
+AS
+DELETE FROM [Recebimentos]
+GO
+CREATE PROCEDURE [Recebimento_Inserir_Caixa]
+@p1 varchar(255) = NULL,
+@Valor_Líquido decimal(18,4) = NULL,
+@Tipo_Pagamento varchar(255) = NULL,
+@CupomNumero decimal(18,4) = NULL,
+@VencimentoDay datetime = NULL,
+@Compensado decimal(18,4) = NULL,
+@OperadorNome varchar(255) = NULL,
+@ValorBruto decimal(18,4) = NULL,
+@Pessoas decimal(18,4) = NULL,
+@Banco varchar(255) = NULL,
+@Cheque varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@ChequeRG varchar(255) = NULL,
+@ConfigPeriodo varchar(255) = NULL,
+@arzDEL bit = NULL,
+@mEsa varchar(255) = NULL,
+@arzSangria bit = NULL,
+@ToShortTimeString varchar(255) = NULL,
+@Loja int = NULL,
+@arzBAL bit = NULL,
+@ComCartao bit = NULL,
+@ComTicket bit = NULL,
+@Entregador varchar(255) = NULL,
+@CaixaNumero varchar(255) = NULL,
+@TempoEntrega datetime = NULL,
+@TempoPreparo datetime = NULL,
+@ConfigDataCaixa datetime = NULL,
+@Repique bit = NULL,
+@ChequeRG2 varchar(255) = NULL,
+@PagtoPendura bit = NULL,
+@null varchar(255) = NULL,
+@COO varchar(255) = NULL,
+@Nothing decimal(18,4) = NULL,
+@COO2 decimal(18,4) = NULL,
+@Nothing2 decimal(18,4) = NULL,
+@CodigoCliente decimal(18,4) = NULL,
+@VariosCartoes bit = NULL,
+@arzCRE bit = NULL,
+@arzAssigned varchar(255) = NULL,
+@ValorMaior decimal(18,4) = NULL,
+@LojaCliente decimal(18,4) = NULL,
+@Credor varchar(255) = NULL,
+@OrdemNF varchar(255) = NULL,
+@SerieNF varchar(255) = NULL,
+@SubserieNF varchar(255) = NULL,
+@TEF bit = NULL,
+@Vinculado bit = NULL,
+@MovDay datetime = NULL,
+@arzAUTO bit = NULL,
+@expLive bit = NULL,
+@NomeTelaBalcao varchar(255) = NULL,
+@GuidNfe varchar(255) = NULL,
+@NULL2 varchar(255) = NULL,
+@Data datetime = NULL,
+@CooConferenciaConta varchar(255) = NULL,
+@p56 varchar(255) = NULL,
+@Config_Perifericos_Serie_ECF varchar(255) = NULL,
+@SerieFiscal varchar(255) = NULL,
+@NumeroSerieECFConferenciaConta varchar(255) = NULL,
+@NULL3 varchar(255) = NULL,
+@NULL4 varchar(255) = NULL,
+@Config_Perifericos_Serie_ECF2 varchar(255) = NULL,
+@NULL5 varchar(255) = NULL,
+@p64 bit = NULL,
+@p65 bit = NULL,
+@GuidVenda varchar(255) = NULL,
+@CodigoIntegracao decimal(18,4) = NULL,
+@CodigoExterno varchar(255) = NULL,
+@PagoOnline bit = NULL,
+@VendaSAT bit = NULL,
+@chaveCFe varchar(255) = NULL
+AS
+INSERT INTO [Recebimentos] ([Valor Líquido], [Tipo Pagamento], [Compensado], [Loja], [Data]) VALUES (@Valor_Líquido, @Tipo_Pagamento, @Compensado, @Loja, @Data)
+GO
+CREATE PROCEDURE [Recebimento_Inserir_Composicoes]
+@dsComposicao varchar(255) = NULL,
+@dsComposicao2 varchar(255) = NULL,
+@p3 varchar(255) = NULL,
+@p4 varchar(255) = NULL,
+@Quantidade decimal(18,4) = NULL,
+@dsComposicao3 varchar(255) = NULL,
+@p7 varchar(255) = NULL,
+@dsComposicao4 varchar(255) = NULL,
+@p9 varchar(255) = NULL,
+@dsComposicao5 varchar(255) = NULL,
+@p11 varchar(255) = NULL,
+@dsComposicao6 varchar(255) = NULL,
+@p13 varchar(255) = NULL,
+@dsComposicao7 varchar(255) = NULL,
+@p15 varchar(255) = NULL,
+@p16 varchar(255) = NULL,
+@Período varchar(255) = NULL,
+@Loja int = NULL,
+@p19 bit = NULL,
+@p20 varchar(255) = NULL,
+@dsComposicao8 varchar(255) = NULL,
+@p22 bit = NULL,
+@p23 bit = NULL,
+@p24 bit = NULL,
+@p25 varchar(255) = NULL,
+@p26 varchar(255) = NULL,
+@p27 bit = NULL,
+@Contador_Inteiros int = NULL,
+@dsComposicao9 varchar(255) = NULL,
+@p30 varchar(255) = NULL,
+@p31 bit = NULL,
+@p32 varchar(255) = NULL,
+@Data_Caixa datetime = NULL,
+@p34 varchar(255) = NULL,
+@p35 varchar(255) = NULL,
+@dsComposicao10 varchar(255) = NULL,
+@p37 bit = NULL,
+@p38 varchar(255) = NULL,
+@p39 varchar(255) = NULL,
+@p40 varchar(255) = NULL,
+@dsComposicao11 varchar(255) = NULL,
+@p42 varchar(255) = NULL,
+@dsComposicao12 varchar(255) = NULL,
+@p44 varchar(255) = NULL,
+@p45 varchar(255) = NULL,
+@dsComposicao13 varchar(255) = NULL,
+@p47 varchar(255) = NULL,
+@dsComposicao14 varchar(255) = NULL,
+@p49 bit = NULL,
+@dsComposicao15 varchar(255) = NULL,
+@p51 varchar(255) = NULL,
+@p52 varchar(255) = NULL,
+@p53 bit = NULL,
+@p54 bit = NULL,
+@p55 bit = NULL,
+@p56 bit = NULL,
+@p57 bit = NULL,
+@p58 bit = NULL,
+@p59 bit = NULL,
+@p60 bit = NULL,
+@TbProduto bit = NULL,
+@GuidVendaGravar varchar(255) = NULL
+AS
+INSERT INTO [Recebimentos] ([Quantidade], [Período], [Loja], [Contador Inteiros], [Data Caixa]) VALUES (@Quantidade, @Período, @Loja, @Contador_Inteiros, @Data_Caixa)
+GO
+CREATE PROCEDURE [Recebimento_Inserir_Produto]
+@consultaCupom varchar(255) = NULL,
+@Nullo varchar(255) = NULL,
+@RsProd varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@p5 decimal(18,4) = NULL,
+@RsProd2 varchar(255) = NULL,
+@Nullo2 varchar(255) = NULL,
+@RsProd3 varchar(255) = NULL,
+@Nullo3 varchar(255) = NULL,
+@RsProd4 varchar(255) = NULL,
+@Nullo4 varchar(255) = NULL,
+@RsProd5 varchar(255) = NULL,
+@p13 decimal(18,4) = NULL,
+@RsProd6 varchar(255) = NULL,
+@Nullo5 varchar(255) = NULL,
+@RsProd7 varchar(255) = NULL,
+@Cupom varchar(255) = NULL,
+@Período varchar(255) = NULL,
+@Loja int = NULL,
+@p20 bit = NULL,
+@Nullo6 varchar(255) = NULL,
+@p22 bit = NULL,
+@RsProd8 varchar(255) = NULL,
+@Entrega bit = NULL,
+@Balcao bit = NULL,
+@Nullo7 varchar(255) = NULL,
+@Caixa int = NULL,
+@p28 bit = NULL,
+@i decimal(18,4) = NULL,
+@RsProd9 varchar(255) = NULL,
+@Nullo8 varchar(255) = NULL,
+@RsProd10 varchar(255) = NULL,
+@p33 bit = NULL,
+@RsProd11 varchar(255) = NULL,
+@HrStr varchar(255) = NULL,
+@Caixa2 datetime = NULL,
+@Nullo9 varchar(255) = NULL,
+@RsProd12 varchar(255) = NULL,
+@TelaVenda varchar(255) = NULL,
+@p40 bit = NULL,
+@RsProd13 varchar(255) = NULL,
+@Nullo10 decimal(18,4) = NULL,
+@p43 decimal(18,4) = NULL,
+@p44 decimal(18,4) = NULL,
+@p45 decimal(18,4) = NULL,
+@RsProd14 varchar(255) = NULL,
+@Nullo11 varchar(255) = NULL,
+@RsProd15 varchar(255) = NULL,
+@p49 decimal(18,4) = NULL,
+@p50 decimal(18,4) = NULL,
+@RsProd16 varchar(255) = NULL,
+@p52 bit = NULL,
+@RsProd17 varchar(255) = NULL,
+@p54 decimal(18,4) = NULL,
+@RsProd18 varchar(255) = NULL,
+@p56 decimal(18,4) = NULL,
+@p57 bit = NULL,
+@p58 bit = NULL,
+@p59 bit = NULL,
+@p60 bit = NULL,
+@p61 bit = NULL,
+@p62 bit = NULL,
+@p63 bit = NULL,
+@p64 bit = NULL,
+@HrStr2 datetime = NULL,
+@p66 datetime = NULL,
+@Nullo12 decimal(18,4) = NULL,
+@Nullo13 varchar(255) = NULL,
+@Nullo14 varchar(255) = NULL,
+@Nullo15 varchar(255) = NULL,
+@Nullo16 decimal(18,4) = NULL,
+@p72 datetime = NULL,
+@Nullo17 varchar(255) = NULL,
+@Nullo18 decimal(18,4) = NULL,
+@p75 bit = NULL,
+@p76 decimal(18,4) = NULL,
+@Nullo19 decimal(18,4) = NULL,
+@Nullo20 decimal(18,4) = NULL,
+@Nullo21 decimal(18,4) = NULL,
+@MovDay datetime = NULL,
+@p81 bit = NULL,
+@expLive bit = NULL,
+@p83 decimal(18,4) = NULL,
+@p84 decimal(18,4) = NULL,
+@p85 varchar(255) = NULL,
+@RsProd19 varchar(255) = NULL,
+@p87 varchar(255) = NULL,
+@RsProd20 varchar(255) = NULL,
+@p89 decimal(18,4) = NULL,
+@RsProd21 varchar(255) = NULL,
+@p91 decimal(18,4) = NULL,
+@RsProd22 varchar(255) = NULL,
+@p93 varchar(255) = NULL,
+@RsProd23 varchar(255) = NULL,
+@p95 varchar(255) = NULL,
+@RsProd24 varchar(255) = NULL,
+@p97 varchar(255) = NULL,
+@RsProd25 varchar(255) = NULL,
+@p99 decimal(18,4) = NULL,
+@RsProd26 varchar(255) = NULL,
+@p101 decimal(18,4) = NULL,
+@RsProd27 varchar(255) = NULL,
+@p103 decimal(18,4) = NULL,
+@RsProd28 varchar(255) = NULL,
+@x01consultaCupom varchar(255) = NULL,
+@x01GlobaisSetores varchar(255) = NULL,
+@null varchar(255) = NULL,
+@null2 varchar(255) = NULL,
+@p109 bit = NULL,
+@null3 varchar(255) = NULL,
+@null4 varchar(255) = NULL,
+@ProdutoHappyHour varchar(255) = NULL,
+@p113 decimal(18,4) = NULL,
+@p114 decimal(18,4) = NULL,
+@GuidVenda varchar(255) = NULL,
+@ValorPIS varchar(255) = NULL,
+@ValorCOFINS varchar(255) = NULL,
+@BaseCalculoPIS varchar(255) = NULL,
+@BaseCalculoCOFINS varchar(255) = NULL,
+@ValorICMS varchar(255) = NULL,
+@BaseCalculoICMS varchar(255) = NULL,
+@ValorUnitario varchar(255) = NULL,
+@Valor_Líquido decimal(18,4) = NULL,
+@Nothing varchar(255) = NULL,
+@RsProd29 varchar(255) = NULL,
+@Nothing2 varchar(255) = NULL,
+@cstIt varchar(255) = NULL,
+@RsProd30 varchar(255) = NULL,
+@Nothing3 varchar(255) = NULL,
+@cfopIt varchar(255) = NULL,
+@RsProd31 varchar(255) = NULL,
+@RsProd32 varchar(255) = NULL,
+@RsProd33 varchar(255) = NULL
+AS
+INSERT INTO [Recebimentos] ([Operador], [Período], [Loja], [Caixa], [Valor Líquido]) VALUES (@Operador, @Período, @Loja, @Caixa, @Valor_Líquido)
+GO
+CREATE PROCEDURE [Recebimento_Limpeza]
+@NumeroMesa decimal(18,4) = NULL,
+@CartaoPortariaDelete bit = NULL
+AS
+SELECT * FROM [Recebimentos]
+GO
+CREATE PROCEDURE [Recebimento_Procura_Controle]
+@p1 varchar(255) = NULL,
+@Caixa int = NULL,
+@Caixa2 decimal(18,4) = NULL,
+@Fechamento varchar(255) = NULL,
+@Tipo_Pagamento varchar(255) = NULL,
+@p6 bit = NULL
+AS
+SELECT * FROM [Recebimentos]
+GO
+CREATE PROCEDURE [Recebimento_Verifica_Conta_Fechada]
+@mEsa decimal(18,4) = NULL
+AS
+SELECT * FROM [Recebimentos]
+GO
+CREATE PROCEDURE [Regiao_Carrega_Grade]
+AS
+SELECT * FROM [Regiao]
+GO
+CREATE PROCEDURE [Regiao_Filtra_Grade]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Regiao]
+GO
+CREATE PROCEDURE [Regiao_Seleciona_Clientes]
+AS
+SELECT * FROM [Regiao]
+GO
+CREATE PROCEDURE [Regiao_Seleciona_NOME]
+AS
+SELECT * FROM [Regiao]
+GO
+CREATE PROCEDURE [Regiao_Seleciona_Registro]
+@Codigo varchar(255) = NULL
+AS
+SELECT * FROM [Regiao]
+GO
+CREATE PROCEDURE [Relacionamento_Financeiro_Delete]
+@p1 varchar(255) = NULL,
+@Controle_Conta_Financeira int = NULL,
+@ControleContaPagar decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+DELETE FROM [Relacionamento Financeiro] WHERE [Controle Conta Financeira] = @Controle_Conta_Financeira AND [Loja] = @Loja
+GO
+CREATE PROCEDURE [Relacionamento_Financeiro_Insert]
+@p1 varchar(255) = NULL,
+@Controle_Conta_Financeira int = NULL,
+@ControleContaPagar decimal(18,4) = NULL,
+@Loja int = NULL,
+@GUID varchar(255) = NULL
+AS
+INSERT INTO [Relacionamento Financeiro] ([Controle Conta Financeira], [Loja]) VALUES (@Controle_Conta_Financeira, @Loja)
+GO
+CREATE PROCEDURE [Restaura_Cupom_Seleciona_Produto]
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [RetornaTextoDeOlhoNoImposto]
+@coo varchar(255) = NULL,
+@serieEcf varchar(255) = NULL
+AS
+SELECT * FROM [OlhoNoImposto]
+GO
+CREATE PROCEDURE [RetornoTEF_Delete]
+AS
+DELETE FROM [Retorno TEF]
+GO
+CREATE PROCEDURE [RetornoTEF_Insert]
+@p1 varchar(255) = NULL,
+@Conteudo text = NULL
+AS
+INSERT INTO [Retorno TEF] ([Conteudo]) VALUES (@Conteudo)
+GO
+CREATE PROCEDURE [Sangrias_Local_Insert]
+@p1 varchar(255) = NULL,
+@Valor decimal(18,4) = NULL,
+@Tipo_Pagamento int = NULL,
+@Cupom decimal(18,4) = NULL,
+@Operador varchar(255) = NULL,
+@Periodo decimal(18,4) = NULL,
+@Loja decimal(18,4) = NULL,
+@Caixa decimal(18,4) = NULL,
+@diaCaixa datetime = NULL,
+@GravarMoviment bit = NULL,
+@COO decimal(18,4) = NULL,
+@FrmVenda varchar(255) = NULL,
+@DiaECF datetime = NULL,
+@NumeroECF varchar(255) = NULL,
+@SerieECF varchar(255) = NULL,
+@Explique varchar(255) = NULL
+AS
+INSERT INTO [Sangrias Local] ([Tipo Pagamento]) VALUES (@Tipo_Pagamento)
+GO
+CREATE PROCEDURE [Selecao_Vendas_Verifica_Caixa_Finalizado]
+AS
+SELECT * FROM [Caixa]
+GO
+CREATE PROCEDURE [Seleciona_Cliente_Pedido_Entrega]
+AS
+SELECT * FROM [pedido]
+GO
+CREATE PROCEDURE [Seleciona_Infos_Produto_Vendido]
+@Mesa decimal(18,4) = NULL,
+@Código int = NULL,
+@p3 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
+GO
+CREATE PROCEDURE [Seleciona_Pedido_Entrega]
+@p1 varchar(255) = NULL,
+@p2 decimal(18,4) = NULL,
+@Loja int = NULL,
+@TextoDigitado decimal(18,4) = NULL
+AS
+SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Select_Estoque_Cupom_Cancelado]
+@p1 varchar(255) = NULL,
+@Coo decimal(18,4) = NULL,
+@Loja int = NULL,
+@cupomInteiro bit = NULL
+AS
+SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Setores_Carrega_Grade]
+AS
+SELECT * FROM [Setores]
+GO
+CREATE PROCEDURE [Setores_Deleta_Registro]
+@Codigo varchar(255) = NULL
+AS
+DELETE FROM [Setores] WHERE [Codigo] = @Codigo
+GO
+CREATE PROCEDURE [Setores_Filtra_Grade]
+@c_Box_Pesquisa varchar(255) = NULL,
+@Busca_Rapida varchar(255) = NULL
+AS
+SELECT * FROM [Setores]
+GO
+CREATE PROCEDURE [Setores_Inserir_Registro]
+@p1 varchar(255) = NULL,
+@Codigo varchar(255) = NULL,
+@Config_Usuario_Nome varchar(255) = NULL,
+@p4 datetime = NULL
+AS
+INSERT INTO [Setores] ([Codigo], [Config Usuario Nome]) VALUES (@Codigo, @Config_Usuario_Nome)
+GO
+CREATE PROCEDURE [Setores_Seleciona_Registro]
+@Codigo varchar(255) = NULL
+AS
+SELECT * FROM [Setores] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+GO
+CREATE PROCEDURE [SetoresdeImpressaoRF_Seleciona]
+@valor varchar(255) = NULL
+AS
+SELECT * FROM [Setores de Impressão RF]
+GO
+CREATE PROCEDURE [Status_Balcao_Delete]
+@p1 varchar(255) = NULL,
+@arz_Terminal decimal(18,4) = NULL
+AS
+DELETE FROM [Status Balcao] WHERE [arz Terminal] = @arz_Terminal
+GO
+CREATE PROCEDURE [Status_Balcao_Insert]
+@p1 varchar(255) = NULL,
+@arz_Terminal decimal(18,4) = NULL
+AS
+INSERT INTO [Status Balcao] ([arz Terminal]) VALUES (@arz_Terminal)
+GO
+CREATE PROCEDURE [Status_CE_Insert]
+@Config_Loja int = NULL
+AS
+INSERT INTO [Status CE] ([Config Loja]) VALUES (@Config_Loja)
+GO
+CREATE PROCEDURE [Status_CE_Select]
+@Config_Loja int = NULL
+AS
+SELECT * FROM [Status CE]
+GO
+CREATE PROCEDURE [Subgrupos_Desconto_Carrega_Grade]
+@Codigo_Desconto decimal(18,4) = NULL
+AS
+SELECT * FROM [Subgrupos Desconto]
+GO
+CREATE PROCEDURE [Subgrupos_Desconto_Deleta_Registro]
+@Codigo float = NULL,
+@p2 varchar(255) = NULL
+AS
+DELETE FROM [Subgrupos Desconto] WHERE [Codigo] = @Codigo
+GO
+CREATE PROCEDURE [Subgrupos_Desconto_Inserir]
+@p1 varchar(255) = NULL,
+@Subgrupo varchar(255) = NULL
+AS
+INSERT INTO [Subgrupos Desconto] ([Subgrupo]) VALUES (@Subgrupo)
+GO
+CREATE PROCEDURE [Subgrupos_Desconto_Verifica_Cadastrado]
+@Codigo float = NULL
+AS
+SELECT * FROM [Subgrupos Desconto] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+GO
+CREATE PROCEDURE [Table_Live_Delete]
+@p1 varchar(255) = NULL,
+@Numero_Caixa int = NULL,
+@Day_Caixa datetime = NULL,
+@Numero_Loja int = NULL,
+@Cupom_Reenvio bit = NULL
+AS
+DELETE FROM [Table Live] WHERE [Numero Caixa] = @Numero_Caixa AND [Day Caixa] = @Day_Caixa AND [Numero Loja] = @Numero_Loja AND [Cupom Reenvio] = @Cupom_Reenvio
+GO
+CREATE PROCEDURE [Table_Live_Insert]
+@p1 varchar(255) = NULL,
+@Nome_Computador varchar(255) = NULL,
+@Cancelado bit = NULL,
+@Day_Caixa datetime = NULL,
+@Numero_Caixa int = NULL,
+@Numero_Loja int = NULL,
+@Cupom_Reenvio bit = NULL,
+@Cx_Unifixado decimal(18,4) = NULL,
+@guid_Venda_Gravar varchar(255) = NULL
+AS
+INSERT INTO [Table Live] ([Nome Computador], [Cancelado], [Day Caixa], [Numero Caixa], [Numero Loja], [Cupom Reenvio], [Cx Unifixado], [guid Venda Gravar]) VALUES (@Nome_Computador, @Cancelado, @Day_Caixa, @Numero_Caixa, @Numero_Loja, @Cupom_Reenvio, @Cx_Unifixado, @guid_Venda_Gravar)
+GO
+CREATE PROCEDURE [Table_Live_Select]
+@Function varchar(255) = NULL
+AS
+SELECT * FROM [Table Live]
+GO
+CREATE PROCEDURE [Table_Live_Update]
+@p1 varchar(255) = NULL,
+@exp_Live bit = NULL,
+@Table_Comp bit = NULL,
+@Numero_Caixa int = NULL,
+@Day_Caixa datetime = NULL,
+@Numero_Loja int = NULL
+AS
+UPDATE [Table Live] SET [exp Live] = @exp_Live, [Table Comp] = @Table_Comp, [Day Caixa] = @Day_Caixa WHERE [Numero Caixa] = @Numero_Caixa AND [Numero Loja] = @Numero_Loja
+GO
+CREATE PROCEDURE [TEFADM_Select]
+AS
+SELECT * FROM [TEFADM]
+GO
+CREATE PROCEDURE [Terminal_IP_Carrega_Grade]
+AS
+SELECT * FROM [Terminal IP]
+GO
+CREATE PROCEDURE [Terminal_IP_Deleta_Registro]
+@Codigo varchar(255) = NULL
+AS
+DELETE FROM [Terminal IP] WHERE [Codigo] = @Codigo
+GO
+CREATE PROCEDURE [Terminal_IP_Inserir_Registro]
+@p1 varchar(255) = NULL,
+@Codigo varchar(255) = NULL,
+@Config_Usuario_Nome varchar(255) = NULL,
+@p4 datetime = NULL
+AS
+INSERT INTO [Terminal IP] ([Codigo], [Config Usuario Nome]) VALUES (@Codigo, @Config_Usuario_Nome)
+GO
+CREATE PROCEDURE [Terminal_IP_Seleciona_Registro]
+@Codigo varchar(255) = NULL
+AS
+SELECT * FROM [Terminal IP] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+GO
+CREATE PROCEDURE [Ticket_1a1_ECF_Insert]
+@Nº_Ticket decimal(18,4) = NULL,
+@NomeProduto varchar(255) = NULL,
+@Query varchar(255) = NULL,
+@booleano bit = NULL
+AS
+INSERT INTO [Ticket 1a1 ECF] ([Nº Ticket]) VALUES (@Nº_Ticket)
+GO
+CREATE PROCEDURE [Ticket_1a1_ECF_Limpa]
+@Nº_Terminal int = NULL
+AS
+DELETE FROM [Ticket 1a1 ECF] WHERE [Nº Terminal] = @Nº_Terminal
+GO
+CREATE PROCEDURE [Ticket_1a1_ECF_Select_Ticket_Terminal]
+@Nº_Ticket decimal(18,4) = NULL
+AS
+SELECT * FROM [Ticket 1a1 ECF] WHERE (@Nº_Ticket IS NULL OR [Nº Ticket] = @Nº_Ticket)
+GO
+CREATE PROCEDURE [Tickets_Carrega_Grade]
+AS
+SELECT * FROM [Tickets]
+GO
+CREATE PROCEDURE [Tickets_Delete_Registro]
+@Código_Ticket decimal(18,4) = NULL,
+@ConfigLoja decimal(18,4) = NULL
+AS
+DELETE FROM [Tickets] WHERE [Código Ticket] = @Código_Ticket
+GO
+CREATE PROCEDURE [Tickets_Filtra_Grade_Numerico]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida decimal(18,4) = NULL,
+@ConfigLoja decimal(18,4) = NULL
+AS
+SELECT * FROM [Tickets]
+GO
+CREATE PROCEDURE [Tickets_Filtra_Grade_Texto]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@ConfigLoja decimal(18,4) = NULL
+AS
+SELECT * FROM [Tickets]
+GO
+CREATE PROCEDURE [Tickets_Inserir_Registro]
+@p1 varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@NDias decimal(18,4) = NULL,
+@DescontoOperadora decimal(18,4) = NULL,
+@DiaSemanaDeposito varchar(255) = NULL,
+@Taxa_Bancária decimal(18,4) = NULL,
+@ConfigLoja decimal(18,4) = NULL,
+@GUID varchar(255) = NULL
+AS
+INSERT INTO [Tickets] ([Taxa Bancária]) VALUES (@Taxa_Bancária)
+GO
+CREATE PROCEDURE [Tickets_Seleciona_Registro]
+@Codigo float = NULL,
+@ConfigLoja decimal(18,4) = NULL
+AS
+SELECT * FROM [Tickets] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+GO
+CREATE PROCEDURE [Tickets_Seleciona_Registro_GUID]
+@Codigo float = NULL,
+@ConfigLoja decimal(18,4) = NULL
+AS
+SELECT * FROM [Tickets] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+GO
+CREATE PROCEDURE [Tickets_Update_Registro]
+@p1 varchar(255) = NULL,
+@p2 datetime = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@NDias decimal(18,4) = NULL,
+@DescontoOperadora decimal(18,4) = NULL,
+@DiaSemanaDeposito varchar(255) = NULL,
+@Taxa_Bancária decimal(18,4) = NULL,
+@Código_Ticket decimal(18,4) = NULL,
+@ConfigLoja decimal(18,4) = NULL
+AS
+UPDATE [Tickets] SET [Taxa Bancária] = @Taxa_Bancária WHERE [Código Ticket] = @Código_Ticket
+GO
+CREATE PROCEDURE [TimesFutebol_CarregaGrade]
+@p1 varchar(255) = NULL,
+@p2 varchar(255) = NULL
+AS
+SELECT * FROM [TimesFutebol]
+GO
+CREATE PROCEDURE [TimesFutebol_FiltraGrade]
+@p1 varchar(255) = NULL,
+@p2 varchar(255) = NULL,
+@p3 varchar(255) = NULL
+AS
+SELECT * FROM [TimesFutebol]
+GO
+CREATE PROCEDURE [TimesFutebol_InsertInicial]
+@p1 varchar(255) = NULL
+AS
+SELECT * FROM [TimesFutebol]
+GO
+CREATE PROCEDURE [TimesFutebol_Selecionar]
+@p1 varchar(255) = NULL,
+@p2 varchar(255) = NULL
+AS
+SELECT * FROM [TimesFutebol]
+GO
+CREATE PROCEDURE [TipoMidia_Insert_Registro_PedidoOnline]
+@TipoMidia int = NULL
+AS
+INSERT INTO [Tipo Midia] ([TipoMidia]) VALUES (@TipoMidia)
+GO
+CREATE PROCEDURE [TIPONF_CFOP_Listar]
+@tipoDaNota varchar(255) = NULL
+AS
+SELECT * FROM [TIPONF_CFOP]
+GO
+CREATE PROCEDURE [TIPONF_CFOP_Update]
+@p1 varchar(255) = NULL,
+@p2 varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL,
+@GetSelectedValue varchar(255) = NULL,
+@GetSelectedValue2 varchar(255) = NULL,
+@GetSelectedValue3 varchar(255) = NULL,
+@NaturezaOp varchar(255) = NULL,
+@COD_CST int = NULL,
+@TipoCSOSN bit = NULL,
+@Tributado bit = NULL,
+@InfAdic varchar(255) = NULL,
+@Obj_MovimentarEstoqueChk bit = NULL,
+@Obj_RealizarRecebimentoChk bit = NULL,
+@Obj_CancelarContasAPagarChk bit = NULL,
+@Obj_EfetuarCreditoContaClienteChk bit = NULL,
+@cBoxTipoDocumento varchar(255) = NULL,
+@rBtnPrecoCusto varchar(255) = NULL,
+@InfAdicFisco varchar(255) = NULL,
+@GetSelectedValue4 varchar(255) = NULL,
+@cBoxFinalidadeNFe decimal(18,4) = NULL,
+@TributadoPISCOFINS bit = NULL,
+@CST_PIS varchar(255) = NULL,
+@TipoCalculoPIS int = NULL,
+@AliquotaPISPer decimal(18,4) = NULL,
+@AliquotaPISValor decimal(18,4) = NULL,
+@CST_COFINS varchar(255) = NULL,
+@TipoCalculoCOFINS int = NULL,
+@AliquotaCOFINSPer decimal(18,4) = NULL,
+@AliquotaCOFINSValor decimal(18,4) = NULL
+AS
+UPDATE [TIPONF_CFOP] SET [Tributado] = @Tributado, [TributadoPISCOFINS] = @TributadoPISCOFINS, [CST_PIS] = @CST_PIS, [TipoCalculoPIS] = @TipoCalculoPIS, [AliquotaPISPer] = @AliquotaPISPer, [AliquotaPISValor] = @AliquotaPISValor, [CST_COFINS] = @CST_COFINS, [TipoCalculoCOFINS] = @TipoCalculoCOFINS, [AliquotaCOFINSPer] = @AliquotaCOFINSPer, [AliquotaCOFINSValor] = @AliquotaCOFINSValor WHERE [COD_CST] = @COD_CST
+GO
+CREATE PROCEDURE [TOTALIZADOR_ICMS_Verificar]
+@p1 varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [Totalizador Local] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Transferencia_Mesa_ECF_Insert]
+@p1 varchar(255) = NULL,
+@Destino decimal(18,4) = NULL,
+@Codigo decimal(18,4) = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Preço decimal(18,4) = NULL,
+@Hora datetime = NULL,
+@Periodo decimal(18,4) = NULL,
+@Operador varchar(255) = NULL,
+@Loja int = NULL,
+@Nº_Caixa int = NULL,
+@Caixa decimal(18,4) = NULL,
+@Sequencia decimal(18,4) = NULL
+AS
+INSERT INTO [Transferencia Mesa ECF] ([Quantidade], [Preço], [Loja], [Nº Caixa]) VALUES (@Quantidade, @Preço, @Loja, @Nº_Caixa)
+GO
+CREATE PROCEDURE [Transferencia_Mesa_Local_Insert]
+@p1 varchar(255) = NULL,
+@Destino decimal(18,4) = NULL,
+@Codigo decimal(18,4) = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Preço decimal(18,4) = NULL,
+@Hora datetime = NULL,
+@Periodo decimal(18,4) = NULL,
+@Operador varchar(255) = NULL,
+@Loja int = NULL,
+@Gravar_em_Moviment bit = NULL,
+@Caixa datetime = NULL,
+@Caixa2 decimal(18,4) = NULL,
+@Sequencia decimal(18,4) = NULL,
+@Código_Produto float = NULL,
+@arzImpresso bit = NULL,
+@guidVendaGravar varchar(255) = NULL
+AS
+INSERT INTO [Transferencia Mesa] ([Quantidade], [Preço], [Loja], [Código Produto]) VALUES (@Quantidade, @Preço, @Loja, @Código_Produto)
+GO
+CREATE PROCEDURE [TransferenciaEstoques_Insert]
+@p1 varchar(255) = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Preço decimal(18,4) = NULL,
+@Valor decimal(18,4) = NULL,
+@Operador varchar(255) = NULL,
+@arzData datetime = NULL,
+@Loja int = NULL,
+@Código_Transferencia int = NULL,
+@Código_Estoque_Origem decimal(18,4) = NULL,
+@Código_Estoque_Destino decimal(18,4) = NULL,
+@Perdas varchar(255) = NULL,
+@Transferência decimal(18,4) = NULL,
+@Composto bit = NULL,
+@Almoxarifado decimal(18,4) = NULL,
+@Processamento decimal(18,4) = NULL,
+@Loja_Destino varchar(255) = NULL,
+@Transferência_Loja int = NULL,
+@arzMotivo varchar(255) = NULL,
+@Almoxarifado_Composto decimal(18,4) = NULL,
+@AlmoxarifadoParteComposto bit = NULL,
+@MotivoDesperdicio varchar(255) = NULL,
+@OperadorDesperdicio varchar(255) = NULL
+AS
+INSERT INTO [Transferencia Estoques] ([Quantidade], [Preço], [Valor], [Operador], [Loja], [Código Transferencia], [Código Estoque Origem], [Código Estoque Destino], [Perdas], [Transferência], [Almoxarifado], [Processamento], [Loja Destino], [Transferência Loja], [Almoxarifado Composto]) VALUES (@Quantidade, @Preço, @Valor, @Operador, @Loja, @Código_Transferencia, @Código_Estoque_Origem, @Código_Estoque_Destino, @Perdas, @Transferência, @Almoxarifado, @Processamento, @Loja_Destino, @Transferência_Loja, @Almoxarifado_Composto)
+GO
+CREATE PROCEDURE [Unidades_Carrega]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Unidades]
+GO
+CREATE PROCEDURE [Unidades_Delete]
+AS
+DELETE FROM [Unidades]
+GO
+CREATE PROCEDURE [Unidades_Filtra]
+@cBoxPesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
+AS
+SELECT * FROM [Unidades]
+GO
+CREATE PROCEDURE [Unidades_Repetido]
+AS
+SELECT * FROM [Unidades]
+GO
+CREATE PROCEDURE [Unidades_Seleciona]
+@codigo decimal(18,4) = NULL
+AS
+SELECT * FROM [Unidades]
+GO
+CREATE PROCEDURE [Unidades_Usando]
+AS
+SELECT * FROM [Unidades]
+GO
+CREATE PROCEDURE [Vendas_Calcula_Desconto]
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Vendas_Calcula_Subtotal]
+@MesaBalcao decimal(18,4) = NULL
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Vendas_Cartao_Verifica_Cartao_Gerado]
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Vendas_Cartoes_Seleciona_Bloqueados]
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Vendas_Cartoes_Seleciona_Cartao_Pago]
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Vendas_Deleta_Produto_Movimentacao]
+@p1 varchar(255) = NULL,
+@Contador int = NULL,
+@Encerrado bit = NULL,
+@EspecialDelete bit = NULL
+AS
+DELETE FROM [Movimentação] WHERE [Contador] = @Contador AND [Encerrado] = @Encerrado
+GO
+CREATE PROCEDURE [Vendas_Especiais_Insert]
+@p1 varchar(255) = NULL,
+@Código_Produto float = NULL,
+@Quantidade decimal(18,4) = NULL,
+@arzCount decimal(18,4) = NULL,
+@Terminal decimal(18,4) = NULL,
+@Encerrado bit = NULL,
+@CupomNumero decimal(18,4) = NULL
+AS
+INSERT INTO [Vendas Especiais] ([Código Produto], [Encerrado]) VALUES (@Código_Produto, @Encerrado)
+GO
+CREATE PROCEDURE [Vendas_Geral_Adiciona_Observacao]
+@MESA int = NULL,
+@Código int = NULL
+AS
+INSERT INTO [Movimentação] ([MESA], [Código]) VALUES (@MESA, @Código)
+GO
+CREATE PROCEDURE [Vendas_Geral_Inserir_Produto]
+@Mesa_1 int = NULL,
+@Garçom_2 int = NULL,
+@Código_Produto_3 float = NULL,
+@Nome_Produto_4 varchar(255) = NULL,
+@Quantidade_5 decimal(18,4) = NULL,
+@Preço_6 decimal(18,4) = NULL,
+@Comanda_7 varchar(255) = NULL,
+@Situação_8 varchar(255) = NULL,
+@Local_Impressão_9 varchar(255) = NULL,
+@Observação_10 varchar(255) = NULL,
+@Período_11 varchar(255) = NULL,
+@Hora_12 datetime = NULL,
+@Observação_Entrega_13 varchar(255) = NULL,
+@Telefone_14 varchar(255) = NULL,
+@Nome_Cliente_15 varchar(255) = NULL,
+@Forma_Pagamento_16 varchar(255) = NULL,
+@Operador_17 varchar(255) = NULL,
+@Terminal_18 int = NULL,
+@1_3_19 decimal(18,4) = NULL,
+@Composição_20 varchar(255) = NULL,
+@Contador_Inteiros_21 int = NULL,
+@Cobrar_Serviço_22 decimal(18,4) = NULL,
+@Cobrar_Consumação_23 decimal(18,4) = NULL,
+@Imposto_24 decimal(18,4) = NULL,
+@Pontos_25 decimal(18,4) = NULL,
+@Tributo_26 decimal(18,4) = NULL,
+@Setor_27 varchar(255) = NULL,
+@Promotor_28 varchar(255) = NULL,
+@Créditos_29 decimal(18,4) = NULL,
+@Taxa_Entrega_30 varchar(255) = NULL,
+@Impresso_Fiscal_31 bit = NULL,
+@Serie_Fiscal_32 varchar(255) = NULL,
+@Código_Cliente_33 int = NULL,
+@Controle_34 int = NULL,
+@Troco_35 decimal(18,4) = NULL,
+@Valor_Desconto_36 decimal(18,4) = NULL,
+@Retirada_Balcão_37 decimal(18,4) = NULL,
+@Horario_Previsto_38 datetime = NULL,
+@Baixa_de_Estoque_39 bit = NULL,
+@Tablita_40 bit = NULL,
+@MesaOriginal_41 varchar(255) = NULL,
+@Numero_Sequencia_42 int = NULL,
+@Gerado decimal(18,4) = NULL,
+@Loja_Cliente_44 decimal(18,4) = NULL,
+@ECF_45 varchar(255) = NULL,
+@Impresso_Pendente_46 bit = NULL,
+@Data_Movimento_ECF_47 datetime = NULL,
+@Mesa_Antes_Tranferencia_48 int = NULL,
+@Capturado_49 decimal(18,4) = NULL,
+@Preco_Original_50 decimal(18,4) = NULL,
+@Quantidade_Original_51 decimal(18,4) = NULL,
+@Adicional_52 bit = NULL,
+@Código_Adicional_53 int = NULL,
+@AdicionalMinimol_54 decimal(18,4) = NULL,
+@cpfSocioTorcedor_55 varchar(255) = NULL,
+@descontoSocioTorcedor_56 decimal(18,4) = NULL,
+@eIngresso_57 varchar(255) = NULL,
+@cpfCnpj_58 varchar(255) = NULL,
+@nomeCliente_59 varchar(255) = NULL,
+@numPedido_62 varchar(255) = NULL,
+@Encerrado_63 bit = NULL,
+@nomeClientePendente_64 varchar(255) = NULL,
+@StatusPedido_65 int = NULL,
+@GuidNfe_60 varchar(255) = NULL,
+@GuidAdicional varchar(255) = NULL,
+@Cod_ProdutoHappyHour int = NULL,
+@Formulario varchar(255) = NULL,
+@GuidVenda varchar(255) = NULL,
+@AcrescimoFracionado decimal(18,4) = NULL,
+@SubTotalItem decimal(18,4) = NULL,
+@TaxaServicoItem decimal(18,4) = NULL,
+@IdFracao int = NULL,
+@PrecoPromocional decimal(18,4) = NULL,
+@CpfNoCupomFiscal varchar(255) = NULL,
+@CodigoIntegracao int = NULL,
+@CodigoExterno varchar(255) = NULL,
+@PagoOnline decimal(18,4) = NULL,
+@ImprimirItem bit = NULL
+AS
+INSERT INTO [Movimentação] ([MESA], [Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Comanda], [Situação], [Local Impressão], [Observação], [Período], [Hora], [Observação Entrega], [telefone], [nomeCliente], [Forma Pagamento], [Operador], [Terminal], [1/3], [Composição], [Contador Inteiros], [Cobrar Serviço], [Cobrar Consumação], [Imposto], [Pontos], [Tributo], [Setor], [Promotor], [Créditos], [Taxa Entrega], [Impresso Fiscal], [Serie Fiscal], [Código Cliente], [Controle], [Troco], [Valor Desconto], [Retirada Balcão], [Horario Previsto], [Baixa de Estoque], [Tablita], [Mesa Original], [Numero Sequencia], [Gerado], [Loja Cliente], [ECF], [Impresso Pendente], [Data Movimento ECF], [Mesa Antes Tranferencia], [Capturado], [Preço Original], [Quantidade Original], [Adicional], [Código Adicional], [AdicionalMinimol], [cpfSocioTorcedor], [descontoSocioTorcedor], [eIngresso], [CPFCNPJ], [nomeCliente], [numPedido], [Encerrado], [nomeClientePendente], [StatusPedido], [GuidNfe], [GuidAdicional], [Cod_ProdutoHappyHour], [Formulario], [guidVenda], [AcrescimoFracionado], [SubTotalItem], [TaxaServicoItem], [IdFracao], [PrecoPromocional], [CpfNoCupomFiscal], [CodigoIntegracao], [CodigoExterno], [PagoOnline], [ImprimirItem]) VALUES (@Mesa_1, @Garçom_2, @Código_Produto_3, @Nome_Produto_4, @Quantidade_5, @Preço_6, @Comanda_7, @Situação_8, @Local_Impressão_9, @Observação_10, @Período_11, @Hora_12, @Observação_Entrega_13, @Telefone_14, @Nome_Cliente_15, @Forma_Pagamento_16, @Operador_17, @Terminal_18, @1_3_19, @Composição_20, @Contador_Inteiros_21, @Cobrar_Serviço_22, @Cobrar_Consumação_23, @Imposto_24, @Pontos_25, @Tributo_26, @Setor_27, @Promotor_28, @Créditos_29, @Taxa_Entrega_30, @Impresso_Fiscal_31, @Serie_Fiscal_32, @Código_Cliente_33, @Controle_34, @Troco_35, @Valor_Desconto_36, @Retirada_Balcão_37, @Horario_Previsto_38, @Baixa_de_Estoque_39, @Tablita_40, @MesaOriginal_41, @Numero_Sequencia_42, @Gerado, @Loja_Cliente_44, @ECF_45, @Impresso_Pendente_46, @Data_Movimento_ECF_47, @Mesa_Antes_Tranferencia_48, @Capturado_49, @Preco_Original_50, @Quantidade_Original_51, @Adicional_52, @Código_Adicional_53, @AdicionalMinimol_54, @cpfSocioTorcedor_55, @descontoSocioTorcedor_56, @eIngresso_57, @cpfCnpj_58, @nomeCliente_59, @numPedido_62, @Encerrado_63, @nomeClientePendente_64, @StatusPedido_65, @GuidNfe_60, @GuidAdicional, @Cod_ProdutoHappyHour, @Formulario, @GuidVenda, @AcrescimoFracionado, @SubTotalItem, @TaxaServicoItem, @IdFracao, @PrecoPromocional, @CpfNoCupomFiscal, @CodigoIntegracao, @CodigoExterno, @PagoOnline, @ImprimirItem)
+GO
+CREATE PROCEDURE [Vendas_Geral_Troca_Preco_Maior]
+@p1 varchar(255) = NULL,
+@LeLista decimal(18,4) = NULL,
+@PrecoUnitario decimal(18,4) = NULL
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Vendas_Geral_Troca_Qtde]
+@p1 varchar(255) = NULL,
+@arzCodigo decimal(18,4) = NULL,
+@arzCount decimal(18,4) = NULL,
+@arzQuantidade decimal(18,4) = NULL,
+@arzPonto decimal(18,4) = NULL,
+@arzCredito decimal(18,4) = NULL,
+@orgQuantidade decimal(18,4) = NULL
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Vendas_Seleciona_Infos_Cartao_Gerado]
+@ds_auxiliar_1 varchar(255) = NULL
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Vendas_Seleciona_Mesa_Agrupada]
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Vendas_Seleciona_Ultimo_Atendente]
+@MESA int = NULL,
+@loja int = NULL
+AS
+SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA) AND (@loja IS NULL OR [loja] = @loja)
+GO
+CREATE PROCEDURE [Verifica_Bloqueio_Caixa]
+@loja int = NULL
+AS
+SELECT * FROM [Caixa] WHERE (@loja IS NULL OR [loja] = @loja)
+GO
+CREATE PROCEDURE [Verifica_Pedido_Cliente_Entrega]
+@Mesa int = NULL,
+@Código_Cliente int = NULL
+AS
+SELECT * FROM [pedido] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa) AND (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente)
+GO
+CREATE PROCEDURE [PedidosOnline_Insert]
+@CodigoIntegracao int = NULL,
+@CodigoExterno varchar(100) = NULL,
+@ValorTotal decimal(18,4) = NULL,
+@PagoOnline bit = NULL
+AS
+INSERT INTO [PedidosOnline] ([CodigoIntegracao], [CodigoExterno], [ValorTotal], [PagoOnline], [Data]) VALUES (@CodigoIntegracao, @CodigoExterno, @ValorTotal, @PagoOnline, getdate())
+GO
+CREATE PROCEDURE [PedidosOnline_Consulta_Status_Mesa]
+@Mesa int = NULL
+AS
+IF NOT EXISTS (SELECT * FROM [Movimentação] WHERE [Mesa] = @Mesa)
+SELECT 'Disponivel'
+ELSE IF EXISTS (SELECT * FROM [Movimentação] WHERE [Mesa] = @Mesa AND [Situação] = 'MESA FECHADA')
+SELECT 'Fechada'
+ELSE
+SELECT 'Aberta'
+GO
+CREATE PROCEDURE [PedidosOnline_Consulta_Item_Codigo_Externo]
+@CodigoIntegracao int = NULL,
+@CodigoExterno varchar(100) = NULL
+AS
+SELECT TOP 1 [Código Produto] FROM [Estoque] WHERE [CodigoExterno] = @CodigoExterno
+GO
+CREATE PROCEDURE [PedidosOnline_Consulta_Movimentacao_Mesa]
+@Mesa int = NULL
+AS
+SELECT [IdFracao], [Adicional], [GuidAdicional], [Contador Unico] AS [CodigoControle], [Código Produto] AS [ProdutoCodigo], [Nome Produto] AS [ProdutoDescricao], [Preço] AS [ProdutoPreco], [Quantidade], [Observação] AS [Observacao], [Quantidade] * [Preço] AS [ValorTotal], [CodigoExterno] FROM [Movimentação] WHERE [Mesa] = @Mesa ORDER BY [Contador Inteiros]
+GO
+CREATE PROCEDURE [PedidosOnline_Consulta_Mesas_Abertas]
+AS
+SELECT DISTINCT [Mesa] FROM [Movimentação] WHERE [CodigoIntegracao] IS NOT NULL
+GO
+CREATE PROCEDURE [PedidosOnline_Transferencias_Itens_Mesa]
+AS
+SELECT [Mesa] AS [MesaAtual], [Mesa Antes Tranferencia] AS [MesaOriginal], [Contador Unico] AS [CodigoControle], [CodigoExterno], [Quantidade] FROM [Movimentação] WHERE [CodigoExterno] IS NOT NULL AND [Mesa Antes Tranferencia] <> [Mesa]
+GO
+CREATE PROCEDURE [PedidosOnline_Consulta_Mesas_Cancelamentos_Itens]
+@Mesa int = NULL
+AS
+SELECT [Código Produto] AS [ProdutoCodigo], [Nome Produto] AS [ProdutoDescricao], [Preço] AS [ProdutoPreco], [Quantidade], [Observação] AS [Observacao], [Quantidade] * [Preço] AS [ValorTotal] FROM [Pedidos Cancelados] WHERE [Mesa] = @Mesa
+GO
+CREATE PROCEDURE [PedidosOnline_Consulta_Dados_Mesa_Aberta]
+@Mesa int = NULL
+AS
+SELECT TOP 1 [Numero Sequencia], (SELECT MAX([Contador Inteiros]) FROM [Movimentação] WHERE [Mesa] = @Mesa) AS [Contador], [GuidVenda] FROM [Movimentação] WHERE [Mesa] = @Mesa
+GO
+CREATE PROCEDURE [PedidosOnline_IdFracao_Update]
+@Mesa int = NULL,
+@ContadorUnico int = NULL,
+@IdFracao int = NULL
+AS
+UPDATE [Movimentação] SET [IdFracao] = @IdFracao WHERE [Mesa] = @Mesa AND [Contador Unico] = @ContadorUnico
+GO
+CREATE PROCEDURE [PedidosOnline_Cardapio_Seleciona]
+@Loja int = NULL,
+@DataAtualizacao datetime = NULL
+AS
+SELECT [Código Produto], [Nome Produto], [Preço Venda], [Subgrupo], [Permitir Venda Fracionada], [ExibirComoAdicional], [Quantidade Minima Adicionais], [Quantidade Maxima Adicionais] FROM [Estoque] WHERE [Loja] = @Loja AND (@DataAtualizacao IS NULL OR [Data Atualização] >= @DataAtualizacao)
+SELECT [Código Produto], [Código Adicional] FROM [Adicionais] WHERE [Loja] = @Loja
+GO
+CREATE PROCEDURE [PedidosOnline_Cardapio_Adicionais_Seleciona]
+@CodigoProduto float = NULL,
+@Loja int = NULL
+AS
+SELECT [Código Adicional] FROM [Adicionais] WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja
+GO
+CREATE PROCEDURE [PedidosOnline_Funcionarios_Seleciona]
+@Loja int = NULL
+AS
+SELECT [Código Funcionário], [Nome Funcionário] FROM [Funcionários] WHERE [Loja] = @Loja ORDER BY [Nome Funcionário]
+GO
+CREATE PROCEDURE [PedidosOnline_Integracao_Nao_Cadastrada]
+AS
+SELECT DISTINCT P.[CodigoIntegracao] FROM [PedidosOnline] P LEFT JOIN [IntegracaoPedidosOnline] I ON I.[CodigoIntegracao] = P.[CodigoIntegracao] WHERE I.[CodigoIntegracao] IS NULL
+GO
+CREATE PROCEDURE [PedidosOnline_Apurar_Comissao_Integracao]
+AS
+SELECT I.[NomeIntegracao], I.[Plano Contas 1], I.[Plano Contas 2], getdate() AS [DataFatura], DATEADD(day, 30, getdate()) AS [DataVencimento], SUM(CASE WHEN I.[TipoComissao] = 'VALOR' THEN I.[Comissao] ELSE P.[ValorTotal] * I.[Comissao] / 100 END) AS [ComissaoPedidosOnline] FROM [PedidosOnline] P INNER JOIN [IntegracaoPedidosOnline] I ON I.[CodigoIntegracao] = P.[CodigoIntegracao] WHERE I.[GerarContasAPagar] = 1 GROUP BY I.[NomeIntegracao], I.[Plano Contas 1], I.[Plano Contas 2]
+GO
+CREATE PROCEDURE [NumeroSessaoSat_Obter]
+AS
+INSERT INTO [NumeroSessaoSat] ([Data]) VALUES (getdate())
+SELECT MAX([NumeroSessao]) AS [NumeroSessao] FROM [NumeroSessaoSat]
+GO
+INSERT INTO [Lojas] ([Código Loja], [NOME LOJA], [Razão Social], [Estado], [Cidade]) VALUES (1, 'LOJA 1', 'LOJA 1', 'SP', 'SAO PAULO')
+GO
+INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Senha], [Membro de Perfil], [Loja]) VALUES (1, 'ADMINISTRADOR', '', 0, 1)
+GO

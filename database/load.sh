@@ -1,0 +1,25 @@
+#!/usr/bin/env bash
+# Creates the suite's databases on the SQL Server stand-in and loads the schema scripts of this
+# folder through its sqlcmd. MISTERCHEFNET's schema also serves DRAVEDEX and SELLERIONET, the
+# databases config/dravedex.ini and config/sellerionet.ini name. A database already present is
+# left as it is, so running this again changes nothing.
+#   database/load.sh            (starts the stand-in through stubs/SqlServer/service.sh)
+set -euo pipefail
+here=$(cd "$(dirname "$0")" && pwd)
+stub=$here/../stubs/SqlServer
+"$stub/service.sh"
+sql() { "$stub/sqlcmd.sh" -S localhost -U sa "$@"; }
+load() {
+  local db=$1 file=$2
+  if sql -d master -Q "SELECT name FROM sysdatabases WHERE name = '$db'" | grep -qix "$db"; then
+    echo "$db: present"
+  else
+    sql -d master -Q "CREATE DATABASE [$db]" >/dev/null
+    sql -d "$db" -i "$file" >/dev/null
+    echo "$db: loaded"
+  fi
+}
+load MISTERCHEFNET "$here/MISTERCHEFNET.sql"
+load MISTERCHEFNETFOTOS "$here/MISTERCHEFNETFOTOS.sql"
+load DRAVEDEX "$here/MISTERCHEFNET.sql"
+load SELLERIONET "$here/MISTERCHEFNET.sql"
