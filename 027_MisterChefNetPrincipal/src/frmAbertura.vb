@@ -105,7 +105,7 @@ Public Class frmAbertura
         Try
             Dim i As Int32 = 0
             Dim t As String
-            t = Util.Config.le("Principal", "Tempo", "100", Util.Config.file)
+            t = Util.ConfigFile.Ler("Principal", "Tempo", "100", Util.ConfigFile.file)
             ' Loops only while arqMenu exists. With the default Tempo of 100, the lock check
             ' starts after 600 × 100 = 60 000 units of dorme; before that, only deleting arqMenu
             ' ends the wait.

@@ -7,6 +7,10 @@ Public Class Banco
 
     Dim cn As SqlConnection
     Public Shared fileConfig As String = "c:\ms\dravedex\dravedex.ini"
+    ' Connection strings, server and database names of the program's bases (central, local
+    ' offline, Access copy), set by the program's configuration when it starts.
+    Public Shared redeServer, redeLocal, redeAccess As String
+    Public Shared nameServer, nameOffline, nameAccess, dataServer, dataOffline As String
     Sub New(ByVal cnStr As String)
         abre(cnStr)
     End Sub

@@ -143,14 +143,14 @@ Partial Public Class FRM_Abertura_Principal
         '**************************
         'INICIO DA ROTINA DO PELTEBEX
         '**************************
-        If Config.le("Dados do Cliente", "Peltebex", "0", UsarCLS.arqConfig) = "1" Then
+        If ConfigFile.Ler("Dados do Cliente", "Peltebex", "0", UsarCLS.arqConfig) = "1" Then
             ' Runs only when "Peltebex" under "Dados do Cliente" is exactly "1"; a missing key reads
             ' as "0" and skips it.
             UsarCLS.PeltebexOperacoesPPD(redeServer, UsarCLS.ConfigLoja, Now())
         End If
 
         'sempre vai estar aqui ja:
-        If UsarCLS.REQAtualizador = "FORCAR FECHAMENTO CAIXA" OrElse (CDbl(Config.le("Caixa", "Tela Selecao", "1", UsarCLS.arqConfig)) = 0.0# Or getPed()) AndAlso Not Licenca_Office Then
+        If UsarCLS.REQAtualizador = "FORCAR FECHAMENTO CAIXA" OrElse (CDbl(ConfigFile.Ler("Caixa", "Tela Selecao", "1", UsarCLS.arqConfig)) = 0.0# Or getPed()) AndAlso Not Licenca_Office Then
             'frentista
 
             'pergunta se tem caixa a abrir e fecha se nao fechou, pois chegou este ABERTURADECAIXA desde que pode abrir apos fechar

@@ -424,7 +424,7 @@ Public Class FRM_Cadastro_Cliente_ECFNFD
                 End If
             End If
 
-            If Util.Config.le("NFe", "Habilitado", "0", Util.Config.file) = "1" And FuncoesDados.getPed() Then
+            If Util.ConfigFile.Ler("NFe", "Habilitado", "0", Util.ConfigFile.file) = "1" And FuncoesDados.getPed() Then
                 ' 36 is YesNo (4) plus Question (32). Answering No leaves the screen open with
                 ' nothing copied out.
                 If (MsgBox("Confirmar os dados para emissão da NF-e?", 36, UsarCLS.paf_nome) = MsgBoxResult.No) Then

@@ -429,7 +429,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             ' NCM is required only when getPed() is True and the "NFe"/"Habilitado" setting reads
             ' exactly "1".
-            If getPed() And Util.Config.le("NFe", "Habilitado", "0", Util.Config.file) = "1" Then
+            If getPed() And Util.ConfigFile.Ler("NFe", "Habilitado", "0", Util.ConfigFile.file) = "1" Then
                 If txtNCM.Text = "" Then
                     OutlookPanelFiscal.Collapsed = True
                     MsgBox("Código NCM não pode ficar em branco !", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)

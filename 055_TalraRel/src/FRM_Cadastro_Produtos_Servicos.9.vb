@@ -214,7 +214,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             ' The menu-visibility checkbox is locked only when this key reads "0". A missing key
             ' also defaults to "0".
-            If Util.Config.le("Dados do Cliente", "Peltebex", "0", UsarCLS.arqConfig) = "0" Then
+            If Util.ConfigFile.Ler("Dados do Cliente", "Peltebex", "0", UsarCLS.arqConfig) = "0" Then
                 chkNaoExibirCardapio.Enabled = False
             End If
 

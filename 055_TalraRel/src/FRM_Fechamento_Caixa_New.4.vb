@@ -205,7 +205,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
             End If
 
 
-            If Util.Config.le("Inventario", "Fechamento Caixa", "0", UsarCLS.arqConfig) = "1" Then
+            If Util.ConfigFile.Ler("Inventario", "Fechamento Caixa", "0", UsarCLS.arqConfig) = "1" Then
                 If MsgBox("Desejar fazer o lançamento do inventário diario agora ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, UsarCLS.paf_nome) = MsgBoxResult.Yes Then
                     ' Each returned row carries the total count of open registers. Retorno1 holds
                     ' that count and Retorno2 holds a register name.
@@ -287,7 +287,7 @@ Problema:
                     Dim nomeMaquinax As String = Util.Computador.nome
                     ' The configured machine defaults to this machine's name, so a missing setting
                     ' sends the text to the local spool.
-                    Dim destinoMaquinax As String = Util.Config.le("IMPRESSORA CAIXA", "Maquina", nomeMaquinax, UsarCLS.arqConfig)
+                    Dim destinoMaquinax As String = Util.ConfigFile.Ler("IMPRESSORA CAIXA", "Maquina", nomeMaquinax, UsarCLS.arqConfig)
                     ' The spool file name is the machine name followed by this number. The number
                     ' keeps successive print jobs from overwriting each other.
                     Dim nomeArquivox As String = UsarCLS.ControleImpressaoRetornaNumero(nomeMaquinax)
@@ -343,7 +343,7 @@ Problema2:
                     End If
 
                     Dim nomeMaquina As String = Util.Computador.nome
-                    Dim destinoMaquina As String = Util.Config.le("IMPRESSORA CAIXA", "Maquina", nomeMaquina, UsarCLS.arqConfig)
+                    Dim destinoMaquina As String = Util.ConfigFile.Ler("IMPRESSORA CAIXA", "Maquina", nomeMaquina, UsarCLS.arqConfig)
                     Dim arquivoEspecifico As String = Nullo
                     Dim horaAgora As String = UsarCLS.ControleImpressaoRetornaNumero(nomeMaquina)
 
@@ -363,7 +363,7 @@ Problema2:
             pbar.Position = 65
             Call FrmEvento()
 
-            If Util.Config.le("Microsiga", "Ativado", "0", UsarCLS.arqConfig) = "1" Then
+            If Util.ConfigFile.Ler("Microsiga", "Ativado", "0", UsarCLS.arqConfig) = "1" Then
                 If UsarCLS.fileMicrosiga(UsarCLS.ConexaoDadosLocal, txtDataAbertura.Text, txtDataAbertura.Text, txtPeriodo.Text, txtFechamento.Text, txtCaixa.Text, True, UsarCLS.ConfigLoja, False) = False Then
                     Return False
                 End If

@@ -39,7 +39,7 @@ Partial Public Class FRM_Pagamento
             If UCase(Util.Banco.nameServer).Equals(UCase(Util.Banco.nameOffline)) Then
                 Me.lblAssinada.Visible = True
                 Me.txtAssinada.Visible = True
-                If Util.Config.le("Pagamentos", "Assinada", "1", FuncoesDados.UsarCLS.arqConfig) = "1" Then
+                If Util.ConfigFile.Ler("Pagamentos", "Assinada", "1", FuncoesDados.UsarCLS.arqConfig) = "1" Then
                     Me.PbAssinadaTouch.Visible = True
                 Else
                     Me.PbAssinadaTouch.Visible = False

@@ -915,7 +915,7 @@ ImprimeContraValeECF:
 
                 ' A new NFD number is generated only when NFe is disabled in the config. The
                 ' number returned by EmiteImpressoNFD2 then replaces it.
-                If Util.Config.le("NFe", "Habilitado", "0", Util.Config.file) = "0" Then
+                If Util.ConfigFile.Ler("NFe", "Habilitado", "0", Util.ConfigFile.file) = "0" Then
                     If UsarCLS.GeraNumeroNFD(Util.Banco.redeServer, False) = False Then
                         FinallyPagamento = False
                         Exit Function

@@ -12,7 +12,7 @@ Public Class FRM_Senha
     ''' Read once when the form is created and passed to every access check; the setting must be
     ''' numeric or CInt throws.
     ''' </summary>
-    Dim digital As Integer = CInt(Config.le("Leitor Digitais", "Ativado", "0", Config.file))
+    Dim digital As Integer = CInt(ConfigFile.Ler("Leitor Digitais", "Ativado", "0", ConfigFile.file))
 
     Public Sub New()
         MyBase.New()
@@ -34,7 +34,7 @@ Public Class FRM_Senha
             Call FuncoesDados.localConexao()
             Call FuncoesDados.servidorConexao()
             If UsarCLS.Config_Cartao_Foto_Portaria = True Then Call FuncoesDados.fotosConexao()
-            If Config.le("Leitor Digitais", "Ativado", "0", Config.file) = "1" Then
+            If ConfigFile.Ler("Leitor Digitais", "Ativado", "0", ConfigFile.file) = "1" Then
                 ControleTeclado1.ExibeDigitais(True)
             Else
                 ControleTeclado1.ExibeDigitais(False)
@@ -71,9 +71,9 @@ Public Class FRM_Senha
     ''' </summary>
     Private Sub botaoDigial()
         Try
-            If CDbl(Config.le("Leitor Digitais", "Ativado", "0", Config.file)) = 1 Then
+            If CDbl(ConfigFile.Ler("Leitor Digitais", "Ativado", "0", ConfigFile.file)) = 1 Then
                 ADMDigitais = False
-                If UCase(Config.le("Leitor Digitais", "Modelo", "NitigenHamster", Config.file)) = _
+                If UCase(ConfigFile.Ler("Leitor Digitais", "Modelo", "NitigenHamster", ConfigFile.file)) = _
                 UCase("NitigenHamster") Then
 
                     IdentificaPelaDigital = 0

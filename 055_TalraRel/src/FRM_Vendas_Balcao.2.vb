@@ -98,7 +98,7 @@ Partial Public Class FRM_Vendas_Balcao
 
             ' The paper alignment reminder appears only without a fiscal printer and with NFe
             ' disabled. In that mode notes are printed on preprinted paper.
-            If (UsarCLS.UsandoECF = False) And (Util.Config.le("NFe", "Habilitado", "0", Util.Config.file) = "0") Then
+            If (UsarCLS.UsandoECF = False) And (Util.ConfigFile.Ler("NFe", "Habilitado", "0", Util.ConfigFile.file) = "0") Then
                 MsgBox("Confira o alinhamento do papel de sua impressora de nota fiscal !", MsgBoxStyle.Information, UsarCLS.paf_nome)
             End If
 

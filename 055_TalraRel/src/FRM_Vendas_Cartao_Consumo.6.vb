@@ -382,7 +382,7 @@ Partial Class FRM_Vendas_Cartao_Consumo
 
             ' The reminder appears only without an ECF, on a terminal that can close accounts, and
             ' with NFe disabled. A missing NFe setting reads as "0".
-            If UsarCLS.UsandoECF = False And Licenca_Terminal_Lancamento = False And Util.Config.le("NFe", "Habilitado", "0", Util.Config.file) = "0" Then
+            If UsarCLS.UsandoECF = False And Licenca_Terminal_Lancamento = False And Util.ConfigFile.Ler("NFe", "Habilitado", "0", Util.ConfigFile.file) = "0" Then
                 MsgBox("Confira o alinhamento do papel de sua impressora de nota fiscal !", MsgBoxStyle.Information, UsarCLS.paf_nome)
             End If
 

@@ -358,7 +358,7 @@ Partial Public Class FRM_Vendas_Entrega
                         Dim NumeroInterno As String
 
                         'Caso seja usado NFe, validar qual o nmero para poder fazer as inseres no banco de dados dos itens
-                        If Util.Config.le("NFe", "Habilitado", "0", Util.Config.file) = "1" Then
+                        If Util.ConfigFile.Ler("NFe", "Habilitado", "0", Util.ConfigFile.file) = "1" Then
                             If Not UsarCLS.GeraNumeroNFD(Util.Banco.redeServer, False) Then GoTo Final
                             NumeroInterno = UsarCLS.Retorno1
                         End If

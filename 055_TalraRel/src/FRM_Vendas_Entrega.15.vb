@@ -217,7 +217,7 @@ Partial Public Class FRM_Vendas_Entrega
                     If NomeClienteECF = "" Then If TelaProcuraClienteECFNFD() = False Then output = False : Exit Function
 
                     ' NumeroNFD is filled only when NFe is enabled in the configuration.
-                    If Util.Config.le("NFe", "Habilitado", "0", Util.Config.file) = "1" Then
+                    If Util.ConfigFile.Ler("NFe", "Habilitado", "0", Util.ConfigFile.file) = "1" Then
                         If UsarCLS.GeraNumeroNFD(UsarCLS.ConexaoDados, False) = False Then output = False : Exit Function
                         NumeroNFD = UsarCLS.Retorno1
                     End If

@@ -126,7 +126,7 @@ Partial Public Class FRM_Vendas_Entrega
                 ' The reminder is shown only without ECF, on a terminal that is not a launch
                 ' terminal, and with NFe Habilitado reading "0". The value "0" is also the default
                 ' when the key is absent.
-                If Not UsarCLS.UsandoECF And Not Licenca_Terminal_Lancamento And Util.Config.le("NFe", "Habilitado", "0", Util.Config.file) = "0" Then
+                If Not UsarCLS.UsandoECF And Not Licenca_Terminal_Lancamento And Util.ConfigFile.Ler("NFe", "Habilitado", "0", Util.ConfigFile.file) = "0" Then
                     MsgBox("Confira o alinhamento do papel de sua impressora de nota fiscal !", vbInformation, UsarCLS.paf_nome)
                 End If
                 If UsarCLS.Config_Entrega_Identificador_Chamadas <> "" Then

@@ -349,7 +349,7 @@ Partial Public Class Frm_Balcao_Touch
             If First Then
                 ' The paper-alignment reminder appears only without an ECF and when the NFe
                 ' setting is "0", which is also its default when the setting is absent.
-                If Not UsarCLS.UsandoECF And Util.Config.le("NFe", "Habilitado", "0", Util.Config.file) = "0" Then MsgBox("Confira o alinhamento do papel de sua impressora de nota fiscal !", MsgBoxStyle.Information, UsarCLS.paf_nome)
+                If Not UsarCLS.UsandoECF And Util.ConfigFile.Ler("NFe", "Habilitado", "0", Util.ConfigFile.file) = "0" Then MsgBox("Confira o alinhamento do papel de sua impressora de nota fiscal !", MsgBoxStyle.Information, UsarCLS.paf_nome)
             End If
 
             ' The same button reads "Gaveta" when BotaoGaveta is set and "Produtos" otherwise.

@@ -78,5 +78,5 @@ Partial Public Class Frm_Balcao_Touch
 
     Dim tjCodigo As String = ""
     'Arquivo config BotaoGaveta
-    Dim BotaoGaveta As Boolean = CBool(Util.Config.le("Caixa", "Botao Gaveta Touch", "0", UsarCLS.arqConfig))
+    Dim BotaoGaveta As Boolean = CBool(Util.ConfigFile.Ler("Caixa", "Botao Gaveta Touch", "0", UsarCLS.arqConfig))
 End Class

@@ -348,7 +348,7 @@ Partial Public Class Frm_Balcao_Touch
                     End If
 
                     ' With NFe off, ordem stays Nothing when it is passed to EmiteImpressoNFD2.
-                    If Util.Config.le("NFe", "Habilitado", "0", Util.Config.file) = "1" Then
+                    If Util.ConfigFile.Ler("NFe", "Habilitado", "0", Util.ConfigFile.file) = "1" Then
 
                         If UsarCLS.GeraNumeroNFD(UsarCLS.ConexaoDados, False) = False Then Exit Function
 

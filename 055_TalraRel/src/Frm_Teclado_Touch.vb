@@ -9,7 +9,7 @@ Public Class Frm_Teclado_Touch
     Public FrmTempo As Boolean
     Dim pode_fechar As Boolean
     Dim tempoConta As Decimal
-    Dim digital As Integer = Config.le("Leitor Digitais", "Ativado", 0, Config.file)
+    Dim digital As Integer = ConfigFile.Ler("Leitor Digitais", "Ativado", 0, ConfigFile.file)
 
     Public Sub New()
         MyBase.New()
@@ -49,7 +49,7 @@ Public Class Frm_Teclado_Touch
             ValorDigitadoTouch = ""
             Timer1.Enabled = True
             UsarCLS.AcessoPermitido = False
-            If Config.le("Leitor Digitais", "Ativado", 0, Config.file) = "1" Then
+            If ConfigFile.Ler("Leitor Digitais", "Ativado", 0, ConfigFile.file) = "1" Then
                 Me.ControleTeclado1.ExibeDigitais(True)
             Else
                 Me.ControleTeclado1.ExibeDigitais(False)
@@ -250,9 +250,9 @@ Public Class Frm_Teclado_Touch
         Try
             ' The reader is never offered during a sale operation, and only the NitigenHamster
             ' model (case-insensitive) is handled.
-            If Config.le("Leitor Digitais", "Ativado", 0, Config.file) = 1 And FrmOperacao <> UsarCLS.FrmVenda Then
+            If ConfigFile.Ler("Leitor Digitais", "Ativado", 0, ConfigFile.file) = 1 And FrmOperacao <> UsarCLS.FrmVenda Then
                 ADMDigitais = False
-                If UCase(Config.le("Leitor Digitais", "Modelo", "NitigenHamster", Config.file)) = UCase("NitigenHamster") Then
+                If UCase(ConfigFile.Ler("Leitor Digitais", "Modelo", "NitigenHamster", ConfigFile.file)) = UCase("NitigenHamster") Then
                     IdentificaPelaDigital = 0
                     ' The keypad is hidden while the modal fingerprint dialog is open. It is shown
                     ' again only if no one was identified.

@@ -413,8 +413,8 @@ Partial Module FuncoesDados
             End If
 
             If Not Util.File.existe("C:\Ms\SelleRionet\Atualizacao.seg") Then
-                If Len(valor) < 2821 Or Util.Numero.c_double(Util.Config.le("Geral", "Versao", "0", Util.Config.file)) < Util.Numero.c_double(ConfigVersao & "." & ConfigRelease) Then
-                    If Util.Config.le("Geral", "Autenticar", "1", Util.Config.file) = "1" Then
+                If Len(valor) < 2821 Or Util.Numero.c_double(Util.ConfigFile.Ler("Geral", "Versao", "0", Util.ConfigFile.file)) < Util.Numero.c_double(ConfigVersao & "." & ConfigRelease) Then
+                    If Util.ConfigFile.Ler("Geral", "Autenticar", "1", Util.ConfigFile.file) = "1" Then
                         MsgBox("Para uso desta versão e necessário autenticar novamente esta licença !", MsgBoxStyle.Exclamation, paf_nome)
                         Shell(arqAUT, AppWinStyle.NormalFocus)
                         Application.Exit()

@@ -469,7 +469,7 @@ ACESSO_OK:
     Function focoAplicativo(ByVal aplicativo As String)
         Try
             ' A missing setting reads as "0", which selects the search by window title.
-            If Util.Config.le("TEF Padrao", "Homologando", "0", UsarCLS.arqConfig) = "0" Then
+            If Util.ConfigFile.Ler("TEF Padrao", "Homologando", "0", UsarCLS.arqConfig) = "0" Then
                 focoSistema(aplicativo)
                 Exit Function
             End If

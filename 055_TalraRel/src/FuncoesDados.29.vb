@@ -392,8 +392,8 @@ Partial Module FuncoesDados
     Public Function getPed() As Boolean
         ' The PED setting overrides ped only when nosso is True and PED/Chave is "1". Otherwise
         ' ped is returned.
-        If nosso() And Util.Config.le("PED", "Chave", "0", Util.Config.file) = "1" Then
-            Return Util.Booleano.c_boolean(Util.Config.le("PED", "Sim", "0", Util.Config.file))
+        If nosso() And Util.ConfigFile.Ler("PED", "Chave", "0", Util.ConfigFile.file) = "1" Then
+            Return Util.Booleano.c_boolean(Util.ConfigFile.Ler("PED", "Sim", "0", Util.ConfigFile.file))
         End If
         Return ped
     End Function
@@ -421,8 +421,8 @@ Partial Module FuncoesDados
             linhas = Util.Texto.linhas(UsarCLS.TextoCaixaECF)
             ' CInt throws on a non-numeric setting, which ends in the catch message. The default
             ' is 150.
-            maximo_linhas = CInt(Util.Config.le("ECF", "Maximo Tickets Gerencial", "150", Util.Config.file))
-            corte = CBool(Util.Config.le("ECF", "Corte", "1", Util.Config.file))
+            maximo_linhas = CInt(Util.ConfigFile.Ler("ECF", "Maximo Tickets Gerencial", "150", Util.ConfigFile.file))
+            corte = CBool(Util.ConfigFile.Ler("ECF", "Corte", "1", Util.ConfigFile.file))
 
             ' These models always take the single-report path, whatever the Corte setting says.
             If corte Then
