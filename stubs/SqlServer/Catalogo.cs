@@ -94,29 +94,33 @@ static class Catalogo
         return $"(SELECT o.id FROM {SysObjects(b)} AS o WHERE o.name = {Tradutor.L(nome)} LIMIT 1)";
     }
 
+    // catalogue rows under names no query of the suite uses, so that its own column names stay the outer query's
+    const string Tabelas = "(SELECT table_schema AS s__, table_name AS t__, table_type AS y__ FROM information_schema.tables) x";
+    const string Colunas = "(SELECT table_schema AS s__, table_name AS t__, column_name AS c__, extra AS e__, is_nullable AS n__, IFNULL(character_maximum_length, numeric_precision) AS p__ FROM information_schema.columns) x";
+
     public static string ObjectProperty(string id, string prop, Tradutor t)
     {
         string Existe(string de, string cond) => $"IF(EXISTS(SELECT 1 FROM {de} WHERE {cond}), 1, 0)";
-        string tab = "information_schema.tables x", onde = $"x.table_schema = DATABASE() AND {Oid("x.table_name", "DATABASE()")} = {id}";
+        string onde = $"x.s__ = DATABASE() AND {Oid("x.t__", "DATABASE()")} = {id}";
         return prop.ToLowerInvariant() switch
         {
-            "isprocedure" => Existe("tds.procedimentos p", $"p.banco = DATABASE() AND p.tipo = 'P' AND {Oid("p.nome", "DATABASE()")} = {id}"),
-            "isusertable" or "istable" => Existe(tab, onde + " AND x.table_type = 'BASE TABLE'"),
-            "isview" => Existe(tab, onde + " AND x.table_type = 'VIEW'"),
-            "tablehasidentity" => Existe("information_schema.columns x", $"x.table_schema = DATABASE() AND x.extra LIKE '%auto_increment%' AND {Oid("x.table_name", "DATABASE()")} = {id}"),
-            "tablehasprimarykey" => Existe("information_schema.table_constraints x", $"x.constraint_schema = DATABASE() AND x.constraint_type = 'PRIMARY KEY' AND {Oid("x.table_name", "DATABASE()")} = {id}"),
+            "isprocedure" => Existe("(SELECT banco AS s__, nome AS t__, tipo AS y__ FROM tds.procedimentos) x", onde + " AND x.y__ = 'P'"),
+            "isusertable" or "istable" => Existe(Tabelas, onde + " AND x.y__ = 'BASE TABLE'"),
+            "isview" => Existe(Tabelas, onde + " AND x.y__ = 'VIEW'"),
+            "tablehasidentity" => Existe(Colunas, onde + " AND x.e__ LIKE '%auto_increment%'"),
+            "tablehasprimarykey" => Existe("(SELECT constraint_schema AS s__, table_name AS t__, constraint_type AS y__ FROM information_schema.table_constraints) x", onde + " AND x.y__ = 'PRIMARY KEY'"),
             _ => "NULL"
         };
     }
 
     public static string ColumnProperty(string id, string coluna, string prop)
     {
-        string onde = $"x.table_schema = DATABASE() AND {Oid("x.table_name", "DATABASE()")} = {id} AND x.column_name = {coluna}";
+        string onde = $"x.s__ = DATABASE() AND {Oid("x.t__", "DATABASE()")} = {id} AND x.c__ = {coluna}";
         return prop.ToLowerInvariant() switch
         {
-            "isidentity" => $"IF(EXISTS(SELECT 1 FROM information_schema.columns x WHERE {onde} AND x.extra LIKE '%auto_increment%'), 1, 0)",
-            "allowsnull" => $"(SELECT IF(x.is_nullable = 'YES', 1, 0) FROM information_schema.columns x WHERE {onde})",
-            "precision" => $"(SELECT IFNULL(x.character_maximum_length, x.numeric_precision) FROM information_schema.columns x WHERE {onde})",
+            "isidentity" => $"IF(EXISTS(SELECT 1 FROM {Colunas} WHERE {onde} AND x.e__ LIKE '%auto_increment%'), 1, 0)",
+            "allowsnull" => $"(SELECT IF(x.n__ = 'YES', 1, 0) FROM {Colunas} WHERE {onde})",
+            "precision" => $"(SELECT x.p__ FROM {Colunas} WHERE {onde})",
             _ => "NULL"
         };
     }

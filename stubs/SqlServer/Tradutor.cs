@@ -36,7 +36,7 @@ class Tradutor : TSqlFragmentVisitor
     }
 
     /// <summary>The fragment as MariaDB SQL.</summary>
-    public string T(TSqlFragment f) => f == null ? "" : Faixa(f.FirstTokenIndex, f.LastTokenIndex);
+    public string T(TSqlFragment f) => f == null ? "" : (f is ExistsPredicate ? "EXISTS " : "") + Faixa(f.FirstTokenIndex, f.LastTokenIndex);
 
     string Faixa(int a, int b)
     {
@@ -295,7 +295,7 @@ class Tradutor : TSqlFragmentVisitor
         "second" or "ss" or "s" => "SECOND", "millisecond" or "ms" => "MILLISECOND", _ => parte.ToUpperInvariant()
     };
 
-    static string Parte(ScalarExpression e) => e is ColumnReferenceExpression c ? c.MultiPartIdentifier.Identifiers[^1].Value : e is StringLiteral s ? s.Value : e.ToString();
+    static string Parte(ScalarExpression e) => e is ColumnReferenceExpression c ? c.MultiPartIdentifier.Identifiers[^1].Value : e is Literal s ? s.Value : e.ToString();
 
     public override void Visit(FunctionCall f)
     {
@@ -328,7 +328,7 @@ class Tradutor : TSqlFragmentVisitor
             "APP_NAME" => () => "''",
             "SCOPE_IDENTITY" => () => ex.Global("@@IDENTITY", this),
             "IDENT_CURRENT" => () => $"(SELECT AUTO_INCREMENT - 1 FROM information_schema.tables WHERE table_schema = DATABASE() AND table_name = {A(0)})",
-            "DATEADD" => () => Parte(a[0]).ToLowerInvariant() is "week" or "wk" or "ww" ? $"DATE_ADD({A(2)}, INTERVAL ({A(1)}) * 7 DAY)" : $"DATE_ADD({A(2)}, INTERVAL ({A(1)}) {Unidade(Parte(a[0]))})",
+            "DATEADD" => () => Parte(a[0]).ToLowerInvariant() is "week" or "wk" or "ww" ? $"DATE_ADD({A(2)}, INTERVAL ({A(1)}) * 7 DAY)" : $"CAST(DATE_ADD({A(2)}, INTERVAL ({A(1)}) {Unidade(Parte(a[0]))}) AS DATETIME(3))",
             "DATEDIFF" => () => Unidade(Parte(a[0])) switch
             {
                 "DAY" => $"DATEDIFF({A(2)}, {A(1)})",
