@@ -1,0 +1,26 @@
+Imports System.Globalization
+Imports System.IO
+Imports System.Threading
+
+''' <summary>
+''' Runs a test as the programs run: in a working folder of its own that holds the C:\Ms\...
+''' folders, with the Brazilian regional settings the suite is written for.
+''' </summary>
+Public Class PastaTemporaria : Implements IDisposable
+    Public ReadOnly Pasta As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
+    Private ReadOnly anterior As String = Environment.CurrentDirectory
+
+    Public Sub New(ParamArray pastas As String())
+        Directory.CreateDirectory(Pasta)
+        For Each p As String In pastas
+            Directory.CreateDirectory(Path.Combine(Pasta, p))
+        Next
+        Environment.CurrentDirectory = Pasta
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.CurrentDirectory = anterior
+        Directory.Delete(Pasta, True)
+    End Sub
+End Class
