@@ -1086,14 +1086,14 @@ CREATE TABLE [Configura Ini] (
 [Arquivo] text NULL,
 [Chave] varchar(255) NULL,
 [Grupo] varchar(100) NULL,
-[Valor] decimal(18,4) NULL
+[Valor] decimal(18,4) NULL DEFAULT 0
 )
 GO
 CREATE TABLE [ConfiguracaoAmbienteNFCe] (
 [Ambiente] varchar(100) NULL,
 [Configuracao] varchar(100) NULL,
 [UF] varchar(2) NULL,
-[Valor] decimal(18,4) NULL
+[Valor] decimal(18,4) NULL DEFAULT 0
 )
 GO
 CREATE TABLE [ConfiguracaoAmbienteNFe] (
@@ -1101,25 +1101,25 @@ CREATE TABLE [ConfiguracaoAmbienteNFe] (
 )
 GO
 CREATE TABLE [ConfiguracaoImpostoWelsaren] (
-[Imposto] decimal(18,4) NULL,
-[CodigoLoja] int NULL
+[Imposto] decimal(18,4) NULL DEFAULT 0,
+[CodigoLoja] int NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Configurações Cartão] (
 [Cartão Pré Pago] varchar(100) NULL,
 [Bloquear Cartão Após Venda] varchar(100) NULL,
-[Busca Por Telefone na Portaria] int NULL,
+[Busca Por Telefone na Portaria] int NULL DEFAULT 0,
 [Cadastrar Mala Direta] varchar(100) NULL,
-[Cadastro de Portaria] int NULL,
+[Cadastro de Portaria] int NULL DEFAULT 0,
 [Cobrar Consumação] bit NULL DEFAULT 0,
 [Cobrar Serviço Sobre Consumação Mínima] varchar(100) NULL,
 [Consumação Individual por Cartão] varchar(100) NULL,
-[Controle de Menor Idade] int NULL,
+[Controle de Menor Idade] int NULL DEFAULT 0,
 [Enter Para Agrupamento] varchar(100) NULL,
 [Entrar Mapa Sem Perguntar] varchar(100) NULL,
-[Entregar na Mesa] int NULL,
+[Entregar na Mesa] int NULL DEFAULT 0,
 [Exibir Nomes Recebimento] varchar(100) NULL,
-[Foto Portaria] int NULL,
+[Foto Portaria] int NULL DEFAULT 0,
 [Gerar Cartão Automático] varchar(100) NULL,
 [Happy Hour Ativado] varchar(100) NULL,
 [Happy Hour Fim] varchar(100) NULL,
@@ -1128,7 +1128,7 @@ CREATE TABLE [Configurações Cartão] (
 [Imprimir Free Pass] varchar(100) NULL,
 [Imprimir Nome Cliente no Ponto Produção] varchar(100) NULL,
 [Imprimir Tickets 1 a 1 Cartão] varchar(100) NULL,
-[Ingresso Obrigatório Portaria] int NULL,
+[Ingresso Obrigatório Portaria] int NULL DEFAULT 0,
 [Liberar Micro Terminal] varchar(100) NULL,
 [Limite Consumo] varchar(100) NULL,
 [Limpar Cadastro Portaria no Abatimento Pré Pago] varchar(100) NULL,
@@ -1138,15 +1138,15 @@ CREATE TABLE [Configurações Cartão] (
 [Não Cobrar Serviço Abaixo Consumação] varchar(100) NULL,
 [Não Exibir Total Cartão] bit NULL DEFAULT 0,
 [Palavra Chave Free Pass] varchar(255) NULL,
-[RG Obrigatório Portaria] int NULL,
-[Valor Consumação Homem] decimal(18,4) NULL,
-[Valor Consumação Mulher] decimal(18,4) NULL,
-[Valor Limite Homem] decimal(18,4) NULL,
-[Valor Limite Mulher] decimal(18,4) NULL
+[RG Obrigatório Portaria] int NULL DEFAULT 0,
+[Valor Consumação Homem] decimal(18,4) NULL DEFAULT 0,
+[Valor Consumação Mulher] decimal(18,4) NULL DEFAULT 0,
+[Valor Limite Homem] decimal(18,4) NULL DEFAULT 0,
+[Valor Limite Mulher] decimal(18,4) NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Configurações Compras] (
-[Atualizar Custo dos Produtos Compostos] decimal(18,4) NULL,
+[Atualizar Custo dos Produtos Compostos] decimal(18,4) NULL DEFAULT 0,
 [Enviar Pedido Email] bit NULL DEFAULT 0,
 [Nome do Email] varchar(255) NULL,
 [e-mail] varchar(255) NULL,
@@ -1164,10 +1164,10 @@ CREATE TABLE [Configurações Conta] (
 [Exibir Frações na Conta] varchar(100) NULL,
 [Exibir Mensagem Troco] varchar(255) NULL,
 [Exibir Primeiro Pedido] varchar(100) NULL,
-[Exibir Tempo Permanência] int NULL,
+[Exibir Tempo Permanência] int NULL DEFAULT 0,
 [Exibir Todos Atendentes na Conta] varchar(100) NULL,
 [Fechar Conta  Operador] varchar(100) NULL,
-[Identifica Consumidor] int NULL,
+[Identifica Consumidor] int NULL DEFAULT 0,
 [Imprime Cupom Como Senha Expandido] varchar(100) NULL,
 [Imprime Observacao do Produto] varchar(255) NULL,
 [Imprime Produto 2 Linhas] varchar(100) NULL,
@@ -1177,14 +1177,14 @@ CREATE TABLE [Configurações Conta] (
 [Imprimir Produtos Preço Zero] bit NULL DEFAULT 0,
 [Imprimir Via Cliente Conta Assinada] varchar(100) NULL,
 [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] varchar(100) NULL,
-[ImprimirValoresConferenciaConta] decimal(18,4) NULL,
+[ImprimirValoresConferenciaConta] decimal(18,4) NULL DEFAULT 0,
 [Mensagem Promocional Linha 1] varchar(255) NULL,
 [Mensagem Promocional Linha 2] varchar(255) NULL,
 [Mensagem Promocional Linha 3] varchar(255) NULL,
-[Máximo Valor Repique] decimal(18,4) NULL,
+[Máximo Valor Repique] decimal(18,4) NULL DEFAULT 0,
 [Não Permitir Fechamento F4] varchar(100) NULL,
 [Não Permitir Fechamento F5] varchar(100) NULL,
-[Número Pessoas Padrão Conta] int NULL,
+[Número Pessoas Padrão Conta] int NULL DEFAULT 0,
 [Pedir Dados Cheque] varchar(100) NULL,
 [Pedir Senha Reabertura de Conta] varchar(100) NULL,
 [PerguntarDesejaImprimirProdutosPontoProducao] varchar(100) NULL,
@@ -1195,22 +1195,22 @@ CREATE TABLE [Configurações Conta] (
 [TelefoneAlerj] varchar(20) NULL,
 [TelefoneProcon] varchar(20) NULL,
 [Texto Identifica Consumidor] varchar(255) NULL,
-[Valor Mínimo Contra Vale] decimal(18,4) NULL
+[Valor Mínimo Contra Vale] decimal(18,4) NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Configurações Controles] (
 [GeraBlocoHMensal] varchar(100) NULL,
 [GeraBlocoHFev] varchar(100) NULL,
 [Obrigatoriedade_Regiao] bit NULL DEFAULT 0,
-[Bloqueia Produto] decimal(18,4) NULL,
-[Bloqueia Especial] decimal(18,4) NULL,
-[Bloqueia Motivo Almoxarifado] decimal(18,4) NULL,
-[Bloqueia Composição] decimal(18,4) NULL,
+[Bloqueia Produto] decimal(18,4) NULL DEFAULT 0,
+[Bloqueia Especial] decimal(18,4) NULL DEFAULT 0,
+[Bloqueia Motivo Almoxarifado] decimal(18,4) NULL DEFAULT 0,
+[Bloqueia Composição] decimal(18,4) NULL DEFAULT 0,
 [LancarDespedicioCancelamentoItem] varchar(100) NULL,
 [BaixarDespedicioFechamentoCaixa] bit NULL DEFAULT 0,
 [Bloqueia Unidades] varchar(100) NULL,
-[Adicionar_Cliente_Assinada_com_Tecla_Enter] int NULL,
-[Controle de Fidelidade] int NULL,
+[Adicionar_Cliente_Assinada_com_Tecla_Enter] int NULL DEFAULT 0,
+[Controle de Fidelidade] int NULL DEFAULT 0,
 [Copia Dados Local] varchar(100) NULL,
 [Exibir Mensagem Pendura Bloqueada Delivery] bit NULL DEFAULT 0,
 [Fornecedor Obrigatório no Cadastro de Produtos] varchar(100) NULL,
@@ -1226,30 +1226,30 @@ CREATE TABLE [Configurações Controles] (
 [Não Usar Tela Cartão] bit NULL DEFAULT 0,
 [Não Usar Tela Delivery] bit NULL DEFAULT 0,
 [Não Usar Tela Mesas] bit NULL DEFAULT 0,
-[Permitir Alterar Preço Compra Produto Composto] decimal(18,4) NULL,
+[Permitir Alterar Preço Compra Produto Composto] decimal(18,4) NULL DEFAULT 0,
 [Receber_Com_Enter_telas_Touch] varchar(100) NULL,
 [Solicitar_Sangria] bit NULL DEFAULT 0,
-[Teclado_Virtual_Para_Buscar_Cliente_Assinada] int NULL,
+[Teclado_Virtual_Para_Buscar_Cliente_Assinada] int NULL DEFAULT 0,
 [Usar Busca de Cliente por Loja] bit NULL DEFAULT 0,
-[Valor_Sangria] decimal(18,4) NULL,
-[contabilizar_ticket_medio_produto] decimal(18,4) NULL,
-[senha_teclado_virtual] int NULL,
-[ticket_medio_na_tela] decimal(18,4) NULL
+[Valor_Sangria] decimal(18,4) NULL DEFAULT 0,
+[contabilizar_ticket_medio_produto] decimal(18,4) NULL DEFAULT 0,
+[senha_teclado_virtual] int NULL DEFAULT 0,
+[ticket_medio_na_tela] decimal(18,4) NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Configurações Entrega] (
-[Ja Converteu Taxa de Entrega em Quantidade] decimal(18,4) NULL,
-[Taxa de Entrega por Quantidade] decimal(18,4) NULL,
+[Ja Converteu Taxa de Entrega em Quantidade] decimal(18,4) NULL DEFAULT 0,
+[Taxa de Entrega por Quantidade] decimal(18,4) NULL DEFAULT 0,
 [EP_MSG_CUPOM_CLIENTE] varchar(100) NULL,
-[EP_SINAL_MINIMO_OBRIGATORIO] decimal(18,4) NULL,
+[EP_SINAL_MINIMO_OBRIGATORIO] decimal(18,4) NULL DEFAULT 0,
 [Alerta Historico Cliente] varchar(255) NULL,
-[Avisar Aniversariante do Mes] int NULL,
+[Avisar Aniversariante do Mes] int NULL DEFAULT 0,
 [Avisar Cliente Inativo] bit NULL DEFAULT 0,
-[Avisar Pontos do Cliente] decimal(18,4) NULL,
+[Avisar Pontos do Cliente] decimal(18,4) NULL DEFAULT 0,
 [Esta é a Central] varchar(100) NULL,
 [Habilitar Entrega Programada] bit NULL DEFAULT 0,
 [Habilitar Pedido em Espera] bit NULL DEFAULT 0,
-[Identificador de Chamadas] int NULL,
+[Identificador de Chamadas] int NULL DEFAULT 0,
 [Imprimir Comprovante Troco no Caixa] bit NULL DEFAULT 0,
 [Imprimir Cupom na Expedição] bit NULL DEFAULT 0,
 [Imprimir Dados Cliente no Pedido] bit NULL DEFAULT 0,
@@ -1257,43 +1257,43 @@ CREATE TABLE [Configurações Entrega] (
 [Imprimir Todos Produtos no Relançamento] bit NULL DEFAULT 0,
 [Imprimir_Conferencia_Expedicao_Pedido] bit NULL DEFAULT 0,
 [Imprimir_Conferencia_Finalizacao] bit NULL DEFAULT 0,
-[Muda Cor Faltando Quanto para Hora Combinada] decimal(18,4) NULL,
-[Muda Cor Faltando Quanto para Padrão] decimal(18,4) NULL,
-[Numero Loja Central] int NULL,
-[Numero de Pedidos Entregue no Tempo Padrão] int NULL,
-[Nº Dias Cliente Inativo] int NULL,
+[Muda Cor Faltando Quanto para Hora Combinada] decimal(18,4) NULL DEFAULT 0,
+[Muda Cor Faltando Quanto para Padrão] decimal(18,4) NULL DEFAULT 0,
+[Numero Loja Central] int NULL DEFAULT 0,
+[Numero de Pedidos Entregue no Tempo Padrão] int NULL DEFAULT 0,
+[Nº Dias Cliente Inativo] int NULL DEFAULT 0,
 [Pedir Cartão de Crédito do Cliente] bit NULL DEFAULT 0,
 [Pedir Operador] bit NULL DEFAULT 0,
-[Quantidade Taxa Entrega Padrao] decimal(18,4) NULL,
+[Quantidade Taxa Entrega Padrao] decimal(18,4) NULL DEFAULT 0,
 [Serial Identificador] varchar(100) NULL,
 [Taxa Entrega] varchar(100) NULL,
-[Taxa Entrega Porcentagem] decimal(18,4) NULL,
+[Taxa Entrega Porcentagem] decimal(18,4) NULL DEFAULT 0,
 [Tempo Adicional para Pedidos] varchar(100) NULL,
 [Tempo Entrega Padrão] varchar(100) NULL,
-[Tempo Limite Padrão] decimal(18,4) NULL,
-[Tempo Retorno Entregador] int NULL,
+[Tempo Limite Padrão] decimal(18,4) NULL DEFAULT 0,
+[Tempo Retorno Entregador] int NULL DEFAULT 0,
 [Usar Cadastro de Bairros] bit NULL DEFAULT 0,
 [Usar Cadastro de Ruas e CEP] bit NULL DEFAULT 0,
 [Usar Central de Entregas] bit NULL DEFAULT 0,
 [Usar Controle de Tempo de Pedidos] bit NULL DEFAULT 0,
-[Codigo] float NULL,
+[Codigo] float NULL DEFAULT 0,
 [Forma de Pagamento] varchar(100) NULL,
 [Nome Cartão] varchar(100) NULL,
 [Nome Ticket] varchar(100) NULL,
-[Valor] decimal(18,4) NULL,
+[Valor] decimal(18,4) NULL DEFAULT 0,
 [PagamentoTef] varchar(100) NULL
 )
 GO
 CREATE TABLE [Configurações Fechamento Caixa] (
 [DataNFeInsumo] datetime NULL,
-[Zerar Numero Cupom] decimal(18,4) NULL,
-[Caixa] int NULL,
+[Zerar Numero Cupom] decimal(18,4) NULL DEFAULT 0,
+[Caixa] int NULL DEFAULT 0,
 [GerarArquivoFechamentoMDB] bit NULL DEFAULT 0,
 [Arquivo] text NULL,
-[Atualizar Preço de Compra na Importação] decimal(18,4) NULL,
+[Atualizar Preço de Compra na Importação] decimal(18,4) NULL DEFAULT 0,
 [Baixar Estoque Local] varchar(100) NULL,
-[Conciliação Caixa] int NULL,
-[Controle de Envio de Fechamento Para Central] int NULL,
+[Conciliação Caixa] int NULL DEFAULT 0,
+[Controle de Envio de Fechamento Para Central] int NULL DEFAULT 0,
 [Copia 2 FTP] varchar(100) NULL,
 [Copia 3 FTP] varchar(100) NULL,
 [Copia Subdiretorio 2 FTP] varchar(100) NULL,
@@ -1311,14 +1311,14 @@ CREATE TABLE [Configurações Fechamento Caixa] (
 [Imprimir Detalhes de Cupons Recebidos] varchar(255) NULL,
 [Imprimir Detalhes de Produtos Cancelados] varchar(255) NULL,
 [Imprimir Detalhes de Produtos Vendidos] varchar(255) NULL,
-[Imprimir Detalhes de Produtos Vendidos Código] int NULL,
+[Imprimir Detalhes de Produtos Vendidos Código] int NULL DEFAULT 0,
 [Imprimir Detalhes de Produtos Vendidos Fornecedores] varchar(255) NULL,
 [Imprimir Detalhes de Sangrias] varchar(255) NULL,
 [Imprimir Detalhes de Ticket Medio] varchar(255) NULL,
 [Imprimir Detalhes de Total de Vendas por Setor] bit NULL DEFAULT 0,
 [Imprimir Detalhes de Venda Hora] varchar(255) NULL,
 [Manter Vendas Local] varchar(100) NULL,
-[Numero de Fechamentos Pendentes Permitido] int NULL,
+[Numero de Fechamentos Pendentes Permitido] int NULL DEFAULT 0,
 [Não Visualizar Fechamento] varchar(100) NULL,
 [Permitir Preenchimento do Bordero Automatico] varchar(100) NULL,
 [Reduzido] varchar(100) NULL,
@@ -1337,11 +1337,11 @@ CREATE TABLE [Configurações Geral] (
 [CFOP Tributado] varchar(100) NULL,
 [cfop_servico] varchar(100) NULL,
 [Versão Sistema] varchar(100) NULL,
-[Nº Loja] int NULL,
+[Nº Loja] int NULL DEFAULT 0,
 [Serie BNF] varchar(100) NULL,
-[Numero Inicio BNF] int NULL,
-[Numero Fim BNF] int NULL,
-[simples estadual] decimal(18,4) NULL,
+[Numero Inicio BNF] int NULL DEFAULT 0,
+[Numero Fim BNF] int NULL DEFAULT 0,
+[simples estadual] decimal(18,4) NULL DEFAULT 0,
 [Bairro] varchar(100) NULL,
 [CFOP Cortesia] varchar(100) NULL,
 [CFOP Devolucao] varchar(100) NULL,
@@ -1372,22 +1372,22 @@ CREATE TABLE [Configurações MelneLix] (
 )
 GO
 CREATE TABLE [Configurações Periféricos] (
-[Porta ECF] int NULL,
+[Porta ECF] int NULL DEFAULT 0,
 [Modelo ECF] varchar(100) NULL,
-[Checar Venda Bruta] decimal(18,4) NULL,
+[Checar Venda Bruta] decimal(18,4) NULL DEFAULT 0,
 [Caminho TEF Discado] varchar(255) NULL,
 [Caminho TEF Dedicado] varchar(255) NULL,
-[Número Vias TEF] int NULL,
+[Número Vias TEF] int NULL DEFAULT 0,
 [Caminho TEF Hipercard] varchar(255) NULL,
 [BalancaProtoloco] varchar(100) NULL,
 [Balança Bits de Dados] varchar(100) NULL,
 [Balança Bits de Parada] varchar(100) NULL,
 [Balança Bits por Segundo] varchar(100) NULL,
 [Balança Paridade] varchar(100) NULL,
-[Balança Porta Serial] int NULL,
+[Balança Porta Serial] int NULL DEFAULT 0,
 [CaminhoArquivoIntegracaoCatraca] text NULL,
-[CodigoEmpresaTEF] int NULL,
-[Controle Abertura Gaveta] int NULL,
+[CodigoEmpresaTEF] int NULL DEFAULT 0,
+[Controle Abertura Gaveta] int NULL DEFAULT 0,
 [Dividir Vários Cupons Para Cartão Crédito] varchar(100) NULL,
 [ECF Restaurante] varchar(100) NULL,
 [Emitir Z Fechamento Caixa] bit NULL DEFAULT 0,
@@ -1401,7 +1401,7 @@ CREATE TABLE [Configurações Periféricos] (
 [Modelo Gaveta] varchar(100) NULL,
 [Modelo PinPad Pendura] varchar(100) NULL,
 [Não Aceitar Preço Zero] bit NULL DEFAULT 0,
-[Não Imprimir Código Interno Cupom] int NULL,
+[Não Imprimir Código Interno Cupom] int NULL DEFAULT 0,
 [RecebimentoComanda] varchar(100) NULL,
 [Senha Abertura Gaveta] varchar(100) NULL,
 [Serial Display Torre Cliente] varchar(100) NULL,
@@ -1413,7 +1413,7 @@ CREATE TABLE [Configurações Rede] (
 [Seletor de Webservice] varchar(100) NULL,
 [Usar Web Service] bit NULL DEFAULT 0,
 [Bloquear Pedido Pendente] varchar(100) NULL,
-[Digitacao por Codigo no Touch] int NULL,
+[Digitacao por Codigo no Touch] int NULL DEFAULT 0,
 [Gravar Cancelamentos Histórico F9 Balcão] varchar(255) NULL,
 [Imprimir Bar Balcão] bit NULL DEFAULT 0,
 [Imprimir Conferência de Produtos ao Suspender Balcão] bit NULL DEFAULT 0,
@@ -1432,7 +1432,7 @@ CREATE TABLE [Configurações Rede] (
 [Imprimir Todos Produtos no Relançamento] bit NULL DEFAULT 0,
 [MotivoCancelamentoTouchScreen] varchar(255) NULL,
 [Não Usar Observação em Touch] bit NULL DEFAULT 0,
-[Palavra Chave Ticket 1 a 1] decimal(18,4) NULL,
+[Palavra Chave Ticket 1 a 1] decimal(18,4) NULL DEFAULT 0,
 [Pedir Senha Cancelamentos F8 Balcão] bit NULL DEFAULT 0,
 [Pedir Senha Cancelamentos F9 Balcão] bit NULL DEFAULT 0,
 [PedirAtendenteAgente] bit NULL DEFAULT 0,
@@ -1441,17 +1441,17 @@ CREATE TABLE [Configurações Rede] (
 )
 GO
 CREATE TABLE [Configurações Vendas] (
-[Regime Especial] decimal(18,4) NULL,
-[Aplicar Desconto Padrão Somente Subtotal] decimal(18,4) NULL,
+[Regime Especial] decimal(18,4) NULL DEFAULT 0,
+[Aplicar Desconto Padrão Somente Subtotal] decimal(18,4) NULL DEFAULT 0,
 [Baixar Estoque On Line] varchar(100) NULL,
 [Bloquear Enter Para Mapa] varchar(100) NULL,
 [Busca Padrão Pendura] varchar(100) NULL,
-[Checar Importação Clientes] int NULL,
-[Checar Importação Funcionários] int NULL,
-[Checar Importação Tabela Produtos] int NULL,
-[Cobrar Frações Pelo Preço Maior] decimal(18,4) NULL,
+[Checar Importação Clientes] int NULL DEFAULT 0,
+[Checar Importação Funcionários] int NULL DEFAULT 0,
+[Checar Importação Tabela Produtos] int NULL DEFAULT 0,
+[Cobrar Frações Pelo Preço Maior] decimal(18,4) NULL DEFAULT 0,
 [Cobrar Serviço] bit NULL DEFAULT 0,
-[Controle de Tablita] int NULL,
+[Controle de Tablita] int NULL DEFAULT 0,
 [Cortesia Exclusiva] varchar(100) NULL,
 [Enter Para Cardápio] varchar(100) NULL,
 [GravarServicoComoProduto] varchar(100) NULL,
@@ -1463,36 +1463,36 @@ CREATE TABLE [Configurações Vendas] (
 [Numeração Mesa Restrita Inicio] varchar(100) NULL,
 [Não Carrega Ultimo Atendente] varchar(100) NULL,
 [Não Imprimir Produtos F3] varchar(100) NULL,
-[Número Dias Conta Assinada] int NULL,
+[Número Dias Conta Assinada] int NULL DEFAULT 0,
 [Ocultar Detalhes Mapa] varchar(255) NULL,
 [Optar Por Repique] varchar(100) NULL,
 [Pede Senha do Atendente] varchar(100) NULL,
 [Pedir Atendente] varchar(100) NULL,
 [Pedir Senha para Transferência de Item] varchar(100) NULL,
 [PedirSomenteCPF] varchar(20) NULL,
-[Procurar Observação Pelo Código] int NULL,
-[RS_Obriga_ID_Consumidor] int NULL,
+[Procurar Observação Pelo Código] int NULL DEFAULT 0,
+[RS_Obriga_ID_Consumidor] int NULL DEFAULT 0,
 [Senha Para Cancelamentos] varchar(100) NULL,
 [Senha Para Conta Assinada] varchar(100) NULL,
 [Senha Para Cortesia] varchar(100) NULL,
-[Tecla de Atalho sem Quantidade] decimal(18,4) NULL,
+[Tecla de Atalho sem Quantidade] decimal(18,4) NULL DEFAULT 0,
 [Texto Serviço] varchar(255) NULL,
 [Trazer Itens Como Transferidos] varchar(100) NULL,
-[Usar Leitor Código Barras] float NULL,
+[Usar Leitor Código Barras] float NULL DEFAULT 0,
 [Usar Observações por Subgrupo] varchar(255) NULL,
-[Valor Serviço] decimal(18,4) NULL
+[Valor Serviço] decimal(18,4) NULL DEFAULT 0
 )
 GO
 CREATE TABLE [ConfiguracoesFidelidadeWEB] (
 [TokenServico] varchar(100) NULL,
 [RedeNome] varchar(100) NULL,
-[DominioId] int NULL,
-[LojaIdFidelidade] decimal(18,4) NULL,
+[DominioId] int NULL DEFAULT 0,
+[LojaIdFidelidade] decimal(18,4) NULL DEFAULT 0,
 [AbrirTelaFidelidadeWebAutomaticamente] bit NULL DEFAULT 0,
-[DiasParaConsultarPontos] decimal(18,4) NULL,
+[DiasParaConsultarPontos] decimal(18,4) NULL DEFAULT 0,
 [EnderecoServico] varchar(255) NULL,
-[ExpiracaoPonto] decimal(18,4) NULL,
-[FatorConversaoPontoCompra] decimal(18,4) NULL,
+[ExpiracaoPonto] decimal(18,4) NULL DEFAULT 0,
+[FatorConversaoPontoCompra] decimal(18,4) NULL DEFAULT 0,
 [FidelidadeWeb] bit NULL DEFAULT 0,
 [ImprimirSaldo] bit NULL DEFAULT 0,
 [PontoDobroSemanaAniversario] bit NULL DEFAULT 0,
@@ -1501,10 +1501,10 @@ CREATE TABLE [ConfiguracoesFidelidadeWEB] (
 GO
 CREATE TABLE [ConfiguracoesSat] (
 [ImagemLogomarca] varchar(100) NULL,
-[CodigoAtivacao] int NULL,
+[CodigoAtivacao] int NULL DEFAULT 0,
 [AssinaturaDigitalCNPJ] varchar(20) NULL,
-[SSID] int NULL,
-[codigo] float NULL,
+[SSID] int NULL DEFAULT 0,
+[codigo] float NULL DEFAULT 0,
 [lanDNS1] varchar(100) NULL,
 [lanDNS2] varchar(100) NULL,
 [lanGW] varchar(100) NULL,
@@ -1515,8 +1515,8 @@ CREATE TABLE [ConfiguracoesSat] (
 [proxy_senha] varchar(100) NULL,
 [proxy_user] varchar(100) NULL,
 [seg] varchar(100) NULL,
-[tipoInter] int NULL,
-[tipoLan] int NULL,
+[tipoInter] int NULL DEFAULT 0,
+[tipoLan] int NULL DEFAULT 0,
 [AmbienteTestes] bit NULL DEFAULT 0,
 [ApresentarTextoLeiOlhoNoImposto] bit NULL DEFAULT 0,
 [ArquivoConfig] text NULL,
@@ -1538,27 +1538,27 @@ CREATE TABLE [ConfiguracoesSat] (
 [PathLogo] varchar(255) NULL,
 [PerguntarImpressoReduzido] bit NULL DEFAULT 0,
 [ProxyIP] varchar(100) NULL,
-[ProxyPorta] int NULL,
+[ProxyPorta] int NULL DEFAULT 0,
 [ProxySenha] varchar(100) NULL,
-[ProxyTipo] int NULL,
+[ProxyTipo] int NULL DEFAULT 0,
 [ProxyUsuario] varchar(100) NULL,
 [Seguranca] varchar(100) NULL,
 [Senha] varchar(100) NULL,
-[TipoInterfaceRede] int NULL,
-[VersaoLayout] int NULL
+[TipoInterfaceRede] int NULL DEFAULT 0,
+[VersaoLayout] int NULL DEFAULT 0
 )
 GO
 CREATE TABLE [ConfiguracoesTef] (
 [NomeTef] varchar(100) NULL,
 [TefSelecionado] bit NULL DEFAULT 0,
-[CodigoLoja] int NULL,
+[CodigoLoja] int NULL DEFAULT 0,
 [Estabelecimento] varchar(100) NULL,
 [HabilitarCieloPremia] bit NULL DEFAULT 0,
 [Id] int IDENTITY(1,1) NOT NULL,
-[NumeroTerminal] int NULL,
-[NumeroVias] int NULL,
+[NumeroTerminal] int NULL DEFAULT 0,
+[NumeroVias] int NULL DEFAULT 0,
 [PermitirCreditoParcelado] bit NULL DEFAULT 0,
-[Porta] int NULL,
+[Porta] int NULL DEFAULT 0,
 [Protocolo] varchar(100) NULL,
 [Servidor] varchar(100) NULL,
 CONSTRAINT [PK_ConfiguracoesTef] PRIMARY KEY ([Id])
@@ -2924,7 +2924,7 @@ CREATE TABLE [G-ECF Comandos] (
 )
 GO
 CREATE TABLE [G-ECF Configurações] (
-[Porta ECF] int NULL,
+[Porta ECF] int NULL DEFAULT 0,
 [Série Ecf] varchar(100) NULL,
 [CNPJ_ECF] varchar(20) NULL,
 [Modelo ECF] varchar(100) NULL
@@ -8990,12 +8990,6 @@ CREATE PROCEDURE [Funcionarios_Seleciona_Registro]
 AS
 SELECT * FROM [Funcionários] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
 GO
-CREATE PROCEDURE [Funcionarios_Seleciona_Usuario]
-@Codigo_Funcionario_1 int = NULL,
-@Loja_2 int = NULL
-AS
-SELECT * FROM [Funcionários] WHERE (@Codigo_Funcionario_1 IS NULL OR [Código Funcionário] = @Codigo_Funcionario_1) AND (@Loja_2 IS NULL OR [Loja] = @Loja_2)
-GO
 CREATE PROCEDURE [Funcionarios_Update_Registro_01_26]
 @p1 varchar(255) = NULL,
 @p2 datetime = NULL,
@@ -9077,14 +9071,6 @@ CREATE PROCEDURE [FuncionariosAcessoLojaInsert]
 @Loja int = NULL
 AS
 SELECT * FROM [Funcionários Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
-GO
-CREATE PROCEDURE [FuncionariosAcessoSelect]
-@codigoUsuario decimal(18,4) = NULL,
-@Tela varchar(255) = NULL,
-@ClassesSelleRioNet decimal(18,4) = NULL,
-@RETAGUARDA varchar(255) = NULL
-AS
-SELECT * FROM [Funcionários Acesso]
 GO
 CREATE PROCEDURE [FuncionariosCadastroTelasSelect]
 AS
@@ -12186,7 +12172,229 @@ AS
 INSERT INTO [NumeroSessaoSat] ([Data]) VALUES (getdate())
 SELECT MAX([NumeroSessao]) AS [NumeroSessao] FROM [NumeroSessaoSat]
 GO
+CREATE PROCEDURE [Funcionarios_Seleciona_Usuario]
+@Codigo_Funcionario_1 int = NULL,
+@Loja_2 int = NULL
+AS
+SELECT * FROM [Funcionários] WHERE [Código Funcionário] = @Codigo_Funcionario_1 AND [Loja] = @Loja_2
+GO
+CREATE PROCEDURE [FuncionariosAcessoSelect]
+@Codigo int = NULL,
+@Tela varchar(100) = NULL,
+@Loja int = NULL,
+@Modulo varchar(50) = NULL
+AS
+SELECT * FROM [Funcionários Acesso] WHERE [Código Funcionário] = @Codigo AND (@Tela IS NULL OR @Tela = '' OR [Tela] = @Tela) AND [Loja] = @Loja
+GO
 INSERT INTO [Lojas] ([Código Loja], [NOME LOJA], [Razão Social], [Estado], [Cidade]) VALUES (1, 'LOJA 1', 'LOJA 1', 'SP', 'SAO PAULO')
 GO
 INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Senha], [Membro de Perfil], [Loja]) VALUES (1, 'ADMINISTRADOR', '', 0, 1)
+GO
+INSERT INTO [Configurações Cartão] ([Busca Por Telefone na Portaria]) VALUES (0)
+GO
+INSERT INTO [Configurações Compras] ([Atualizar Custo dos Produtos Compostos]) VALUES (0)
+GO
+INSERT INTO [Configurações Conta] ([Exibir Tempo Permanência]) VALUES (0)
+GO
+INSERT INTO [Configurações Controles] ([Obrigatoriedade_Regiao]) VALUES (0)
+GO
+INSERT INTO [Configurações Entrega] ([Ja Converteu Taxa de Entrega em Quantidade]) VALUES (0)
+GO
+INSERT INTO [Configurações Fechamento Caixa] ([Zerar Numero Cupom]) VALUES (0)
+GO
+INSERT INTO [Configurações Fidelidade] ([Servidor]) VALUES (NULL)
+GO
+INSERT INTO [Configurações Geral] ([Nº Loja]) VALUES (1)
+GO
+INSERT INTO [Configurações MelneLix] ([Usuario]) VALUES (NULL)
+GO
+INSERT INTO [Configurações Periféricos] ([Porta ECF]) VALUES (0)
+GO
+INSERT INTO [Configurações Rede] ([Usar Web Service]) VALUES (0)
+GO
+INSERT INTO [Configurações Vendas] ([Regime Especial]) VALUES (0)
+GO
+INSERT INTO [G-ECF Configurações] ([Porta ECF]) VALUES (0)
+GO
+INSERT INTO [Funcionarios Cadastro Telas] ([TELA], [MODULO]) VALUES
+('ABERTURA DE CAIXA', 'RETAGUARDA'),
+('ACOMPANHAMENTO GERAL DA CASA', 'RETAGUARDA'),
+('ADICIONAR PAGAMENTO NA CONCILIAÇÃO', 'RETAGUARDA'),
+('AJUSTAR MARGEM DE LUCRO', 'RETAGUARDA'),
+('ALTERAR FATOR PRODUTO', 'RETAGUARDA'),
+('ANALISE DE CMV REALIZADO', 'RETAGUARDA'),
+('ANÁLISE DE PRODUTO', 'RETAGUARDA'),
+('AREA LOJA', 'RETAGUARDA'),
+('BACKUP', 'RETAGUARDA'),
+('BALANCETE', 'RETAGUARDA'),
+('CADASTRO DE ADICIONAIS', 'RETAGUARDA'),
+('CADASTRO DE BAIRROS', 'RETAGUARDA'),
+('CADASTRO DE CARTÕES DE CRÉDITO', 'RETAGUARDA'),
+('CADASTRO DE CFOP', 'RETAGUARDA'),
+('CADASTRO DE CLIENTES', 'RETAGUARDA'),
+('CADASTRO DE COMBO', 'RETAGUARDA'),
+('CADASTRO DE COMPOSIÇÕES', 'RETAGUARDA'),
+('CADASTRO DE CONTABILISTAS', 'RETAGUARDA'),
+('CADASTRO DE CONTAS A PAGAR', 'RETAGUARDA'),
+('CADASTRO DE CONTAS FINANCEIRAS', 'RETAGUARDA'),
+('CADASTRO DE CST', 'RETAGUARDA'),
+('CADASTRO DE DADOS DE REDUÇÃO Z', 'RETAGUARDA'),
+('CADASTRO DE DESCONTOS', 'RETAGUARDA'),
+('CADASTRO DE ESTOQUE AUXILIAR', 'RETAGUARDA'),
+('CADASTRO DE FORMAS DE PAGAMENTO', 'RETAGUARDA'),
+('CADASTRO DE FORNECEDORES', 'RETAGUARDA'),
+('CADASTRO DE FUNCIONÁRIOS', 'RETAGUARDA'),
+('CADASTRO DE GRUPO E SUBGRUPO', 'RETAGUARDA'),
+('CADASTRO DE IDENTIFICADORES', 'RETAGUARDA'),
+('CADASTRO DE INTEGRACAO DE PEDIDOS ONLINE', 'RETAGUARDA'),
+('CADASTRO DE LOJAS', 'RETAGUARDA'),
+('CADASTRO DE MOTIVOS DE CANCELAMENTO', 'RETAGUARDA'),
+('CADASTRO DE MOTIVOS DE PONTOS DE FRANQUIAS', 'RETAGUARDA'),
+('CADASTRO DE OBSERVAÇÕES', 'RETAGUARDA'),
+('CADASTRO DE PLANO DE CONTAS', 'RETAGUARDA'),
+('CADASTRO DE PRODUTOS', 'RETAGUARDA'),
+('CADASTRO DE PRODUTOS HAPPY HOUR', 'RETAGUARDA'),
+('CADASTRO DE RUAS E CEP', 'RETAGUARDA'),
+('CADASTRO DE TERMINAIS x ESTOQUE', 'RETAGUARDA'),
+('CADASTRO DE TICKETS', 'RETAGUARDA'),
+('CADASTRO DE TIPO DE NOTA', 'RETAGUARDA'),
+('CADASTRO DE TIPO DE NOTA – CONFIGURAÇÕES', 'RETAGUARDA'),
+('CADASTRO DE UNIDADES', 'RETAGUARDA'),
+('CALENDÁRIO CONTAS A PAGAR', 'RETAGUARDA'),
+('CALENDÁRIO DE ANIVERSÁRIOS', 'RETAGUARDA'),
+('CALENDÁRIO DE RECEBIMENTOS', 'RETAGUARDA'),
+('CANCELAMENTO SAIDA ENTREGADOR', 'RETAGUARDA'),
+('CHEQUES RECEBIDOS', 'RETAGUARDA'),
+('CMV', 'RETAGUARDA'),
+('COMISSÕES POR PERÍODO', 'RETAGUARDA'),
+('COMPARATIVO DE CONTAS', 'RETAGUARDA'),
+('COMPRAS DE PRODUTOS', 'RETAGUARDA'),
+('COMPRAS DIÁRIAS', 'RETAGUARDA'),
+('COMPRAS MENSAIS DE FORNECEDORES', 'RETAGUARDA'),
+('COMPRAS MENSAIS DE PRODUTOS', 'RETAGUARDA'),
+('CONCILIAR CAIXA COM VALOR DIFERENTE AO APURADO', 'RETAGUARDA'),
+('CONCILIAÇÕES PENDENTES', 'RETAGUARDA'),
+('CONSULTA / CANCELAMENTO DE NF-e', 'RETAGUARDA'),
+('CONSUMO DE CLIENTES', 'RETAGUARDA'),
+('CONSUMO DE CLIENTES DETALHADO', 'RETAGUARDA'),
+('CONTAS A PAGAR', 'RETAGUARDA'),
+('CONTAS A PAGAR MENSAL', 'RETAGUARDA'),
+('CONTAS CANCELADAS', 'RETAGUARDA'),
+('CONTROLE DE ACESSO', 'RETAGUARDA'),
+('CONTROLE DE TABLITA', 'RETAGUARDA'),
+('COTAÇÃO DE PREÇO', 'RETAGUARDA'),
+('CRÉDITOS DE PROMOTER', 'RETAGUARDA'),
+('DELETAR PRODUTO ESTOQUE AUXILIAR', 'RETAGUARDA'),
+('DEMONSTRATIVO DE RESULTADOS', 'RETAGUARDA'),
+('DESCIDA DE PRODUTOS', 'RETAGUARDA'),
+('DESCONTOS', 'RETAGUARDA'),
+('DIFERENÇAS DE CAIXA', 'RETAGUARDA'),
+('DÉBITO AUTOMÁTICO', 'RETAGUARDA'),
+('EDITAR PEDIDO DE COMPRA', 'RETAGUARDA'),
+('EFETUA PAGAMENTO DE CONTAS A PAGAR', 'RETAGUARDA'),
+('EMISSÃO DE ETIQUETAS DE COD. BARRAS', 'RETAGUARDA'),
+('ENCOMENDAR PRODUTOS', 'RETAGUARDA'),
+('ENTRADA', 'RETAGUARDA'),
+('ENTRADA DE MERCADORIAS', 'RETAGUARDA'),
+('ENVIAR CADASTRO DE PRODUTOS E COMPOSIÇÕES', 'RETAGUARDA'),
+('ESTOQUE AUXILIAR', 'RETAGUARDA'),
+('ESTOQUE GERAL', 'RETAGUARDA'),
+('ESTORNA PAGAMENTO DE CONTAS A PAGAR', 'RETAGUARDA'),
+('EXPORTAR CADASTRO PARA BALANÇA', 'RETAGUARDA'),
+('FATURAMENTO', 'RETAGUARDA'),
+('FATURAMENTO POR PERÍODO', 'RETAGUARDA'),
+('FATURAR PEDIDO', 'RETAGUARDA'),
+('FECHAMENTOS RECEBIDOS POR EMAIL', 'RETAGUARDA'),
+('FECHAR CONTA', 'RETAGUARDA'),
+('FLUXO DE CAIXA', 'RETAGUARDA'),
+('FOLHA DE INVENTARIO', 'RETAGUARDA'),
+('FUNÇÕES ADMINISTRATIVAS', 'RETAGUARDA'),
+('GASTOS COM INSUMOS', 'RETAGUARDA'),
+('GIRO DE MESAS', 'RETAGUARDA'),
+('GRÁFICOS', 'RETAGUARDA'),
+('INUTILIZAR NOTAS NFC-E', 'RETAGUARDA'),
+('INVENTÁRIO', 'RETAGUARDA'),
+('LANÇAMENTO DE PRODUTOS CORTESIA', 'RETAGUARDA'),
+('LANÇAR CRÉDITO CLIENTE', 'RETAGUARDA'),
+('LIBERAR CARTAO CATRACA', 'RETAGUARDA'),
+('LISTAGEM DE ASSINADAS', 'RETAGUARDA'),
+('LISTAGEM DE CLIENTES COM DEVOLUÇÃO ATRASADA', 'RETAGUARDA'),
+('LISTAGEM DE COMODATO/CONSIGNAÇÃO EM ATRASO', 'RETAGUARDA'),
+('LISTAGEM DE CORTESIAS', 'RETAGUARDA'),
+('LISTAGEM DE CUPONS', 'RETAGUARDA'),
+('LISTAGEM DE FORNECEDORES', 'RETAGUARDA'),
+('LISTAGEM DE FUNCIONARIOS', 'RETAGUARDA'),
+('LISTAGEM DE INVENTÁRIO', 'RETAGUARDA'),
+('LISTAGEM DE ITENS COM NÚMERO DE IDENTIFICAÇÃO', 'RETAGUARDA'),
+('LISTAGEM DE MOTIVOS DE CANCELAMENTO', 'RETAGUARDA'),
+('LISTAGEM DE PLANO DE CONTAS', 'RETAGUARDA'),
+('LISTAGEM DE VENDAS SINTÉTICAS', 'RETAGUARDA'),
+('LIVRO CAIXA', 'RETAGUARDA'),
+('MODELO LOJA', 'RETAGUARDA'),
+('MOVIMENTAÇÃO DE COFRE', 'RETAGUARDA'),
+('MOVIMENTAÇÃO FINANCEIRA', 'RETAGUARDA'),
+('MRC', 'RETAGUARDA'),
+('MUDANCA DE PERFIL DE USUARIO', 'RETAGUARDA'),
+('ORDENACAO PRODUTOS TOUCH', 'RETAGUARDA'),
+('ORÇAMENTO', 'RETAGUARDA'),
+('PEDIDO', 'RETAGUARDA'),
+('PEDIDOS ENTREGUES POR DATA', 'RETAGUARDA'),
+('PEDIDOS REIMPRESSOS', 'RETAGUARDA'),
+('PERMITIR TROCAR DE LOJA', 'RETAGUARDA'),
+('PONTOS DE FRANQUIAS', 'RETAGUARDA'),
+('PONTUACAO DE CLIENTES', 'RETAGUARDA'),
+('PREÇO MÉDIO DE COMPRA', 'RETAGUARDA'),
+('PROCURA CARTÕES PORTARIA', 'RETAGUARDA'),
+('PRODUCAO DE PRODUTOS', 'RETAGUARDA'),
+('PRODUTOS CANCELADOS', 'RETAGUARDA'),
+('PRODUTOS COMPOSTOS E PROCESSADOS', 'RETAGUARDA'),
+('PRODUTOS POR OPERADOR', 'RETAGUARDA'),
+('PRODUTOS POR SETOR', 'RETAGUARDA'),
+('PRODUÇÃO ANTES DE 7 DIAS', 'RETAGUARDA'),
+('PRODUÇÃO DE PRODUTOS COMPOSTOS E PROCESSADOS', 'RETAGUARDA'),
+('PRÉ SPED PIS COFINS', 'RETAGUARDA'),
+('REAJUSTE DE PREÇO DOS PRODUTOS', 'RETAGUARDA'),
+('RECEBER CARTAO ZERADO', 'RETAGUARDA'),
+('RECEBER CONTA', 'RETAGUARDA'),
+('RECEBER FECHAMENTOS DE CAIXA', 'RETAGUARDA'),
+('REIMPRESSÃO DE CAIXAS', 'RETAGUARDA'),
+('RELATORIO CONSUMO FUNCIONARIO POR EMPRESA', 'RETAGUARDA'),
+('RELATORIO FLUXO DE PESSOAS', 'RETAGUARDA'),
+('RELATORIO REDUCAO Z', 'RETAGUARDA'),
+('RELATORIO TOTAL REFEICAO', 'RETAGUARDA'),
+('RELATORIO TOTAL REFEICAO EMPREGADOS', 'RETAGUARDA'),
+('RELATÓRIO DE COMISSÕES NO ECF', 'RETAGUARDA'),
+('RELATÓRIOS DESCRITIVOS', 'RETAGUARDA'),
+('RELAÇÃO DE PONTOS DE FRANQUIAS', 'RETAGUARDA'),
+('RESUMO DE MOVIMENTO', 'RETAGUARDA'),
+('RETORNO DE COMODATO', 'RETAGUARDA'),
+('RETORNO DE CONSIGNAÇÃO', 'RETAGUARDA'),
+('SAIDA DE ALMOXARIFADO', 'RETAGUARDA'),
+('SANGRIAS', 'RETAGUARDA'),
+('SAÍDAS DE ALMOXARIFADO', 'RETAGUARDA'),
+('SERVIÇO DE VALETES', 'RETAGUARDA'),
+('SINTEGRA', 'RETAGUARDA'),
+('SPED', 'RETAGUARDA'),
+('TAXA DE FRANQUIA', 'RETAGUARDA'),
+('TEMPOS ENTREGAS', 'RETAGUARDA'),
+('TRANSFERENCIA DE PRODUTOS', 'RETAGUARDA'),
+('TRANSFERÊNCIA DE ESTOQUE ENTRE LOJAS', 'RETAGUARDA'),
+('TRANSFERÊNCIA ENTRE ESTOQUES', 'RETAGUARDA'),
+('VENDA DE PRODUTOS E ADICIONAIS', 'RETAGUARDA'),
+('VENDA DE PRODUTOS POR HORA', 'RETAGUARDA'),
+('VENDAS DE COMBOS', 'RETAGUARDA'),
+('VENDAS DE PEDIDOS ONLINE', 'RETAGUARDA'),
+('VENDAS ON LINE', 'RETAGUARDA'),
+('VENDAS POR TERMINAL', 'RETAGUARDA'),
+('VENDAS PRODUTOS GRUPO SUBGRUPO FORNECEDORES', 'RETAGUARDA'),
+('VISUALIZA CAIXAS', 'RETAGUARDA'),
+('VISUALIZA COMISSÕES', 'RETAGUARDA'),
+('VISUALIZA PEDIDOS DE ENTREGA', 'RETAGUARDA'),
+('VISUALIZA PRODUTOS VENDIDOS', 'RETAGUARDA'),
+('VISUALIZA PRODUTOS VENDIDOS POR HORA', 'RETAGUARDA'),
+('VISUALIZA PROMOTORES', 'RETAGUARDA'),
+('VISUALIZA RELATORIOS GERADOS', 'RETAGUARDA'),
+('VISUALIZA RESUMO DE MOVIMENTO', 'RETAGUARDA')
+GO
+INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Tela], [Modulo], [Loja], [Incluir], [Gravar], [Excluir], [Visualizar]) SELECT 1, [TELA], [MODULO], 1, 1, 1, 1, 1 FROM [Funcionarios Cadastro Telas]
 GO
