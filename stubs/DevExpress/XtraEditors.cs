@@ -85,8 +85,35 @@ namespace DevExpress.XtraEditors
         public BorderStyles ButtonStyle { get; set; } = BorderStyles.Default;
         public ImageLocation ImageLocation { get; set; }
 
-        protected override void OnMouseDown(MouseEventArgs e) { down = e.Button == MouseButtons.Left; Invalidate(); base.OnMouseDown(e); }
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            down = e.Button == MouseButtons.Left; Invalidate(); base.OnMouseDown(e);
+            // An Enter handler that runs the message loop may already have taken the button's release.
+            if (down && (MouseButtons & MouseButtons.Left) == 0) { down = false; Capture = false; }
+        }
         protected override void OnMouseUp(MouseEventArgs e) { down = false; Invalidate(); base.OnMouseUp(e); }
+        protected override void OnLostFocus(EventArgs e) { down = false; Invalidate(); base.OnLostFocus(e); }
+
+        // Mono raises Enter before the button takes the focus: where an Enter handler has sent the
+        // focus elsewhere, as the touch keyboards do, the focus goes back there once the button has it.
+        Control redirect;
+        protected override void OnEnter(EventArgs e)
+        {
+            base.OnEnter(e);
+            redirect = Focused ? null : FocusedIn(FindForm());
+        }
+        static Control FocusedIn(Control c)
+        {
+            if (c == null || c.Focused) return c;
+            foreach (Control k in c.Controls) { var f = FocusedIn(k); if (f != null) return f; }
+            return null;
+        }
+        protected override void OnGotFocus(EventArgs e)
+        {
+            var r = redirect; redirect = null;
+            if (r != null && !r.IsDisposed) { r.Focus(); return; }
+            base.OnGotFocus(e);
+        }
 
         protected override void OnPaint(PaintEventArgs e)
         {

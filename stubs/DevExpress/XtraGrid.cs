@@ -99,7 +99,7 @@ namespace DevExpress.XtraGrid.Views.Base
         readonly DataGridView grid = new DataGridView
         {
             Dock = DockStyle.Fill, AutoGenerateColumns = false, AllowUserToAddRows = false, AllowUserToDeleteRows = false,
-            SelectionMode = DataGridViewSelectionMode.FullRowSelect, MultiSelect = false
+            SelectionMode = DataGridViewSelectionMode.FullRowSelect, MultiSelect = false, BackgroundColor = System.Drawing.SystemColors.Window
         };
         int focused = GridControl.InvalidRowHandle;
         bool building;
