@@ -36,7 +36,7 @@ static class Catalogo
         $"(SELECT {Oid("c.table_name", b)} AS id, c.column_name AS name, c.ordinal_position AS colid, c.ordinal_position AS colorder, " +
         $"IF(c.extra LIKE '%auto_increment%', 128, 0) AS status, {Xtype("c")} AS xtype, {Xtype("c")} AS xusertype, " +
         "IFNULL(c.character_maximum_length, c.numeric_precision) AS length, c.numeric_precision AS prec, c.numeric_scale AS scale, " +
-        $"IF(c.is_nullable = 'YES', 1, 0) AS isnullable, 0 AS iscomputed FROM information_schema.columns c WHERE c.table_schema = {b})";
+        $"IF(c.is_nullable = 'YES', 1, 0) AS isnullable, 0 AS iscomputed, 0 AS cdefault FROM information_schema.columns c WHERE c.table_schema = {b})";
 
     static string Bancos(string campos) => $"(SELECT {campos} FROM information_schema.schemata s WHERE s.schema_name NOT IN {Ocultos})";
     static string Arquivo => "CONCAT(@@datadir, s.schema_name, '.mdf')";
@@ -45,6 +45,7 @@ static class Catalogo
     public static string Tabela(SchemaObjectName n, Tradutor t)
     {
         string nome = n.BaseIdentifier.Value.ToLowerInvariant(), esquema = n.SchemaIdentifier?.Value.ToLowerInvariant();
+        if (esquema == "") esquema = null;
         string db = n.DatabaseIdentifier?.Value;
         string b = db == null || db.Equals("master", StringComparison.OrdinalIgnoreCase) && nome.StartsWith("sys") ? "DATABASE()" : Tradutor.L(db);
         if (esquema == "information_schema")
@@ -74,6 +75,14 @@ static class Catalogo
             "tables" when esquema == "sys" => $"(SELECT * FROM {SysObjects(b)} AS o WHERE o.xtype = 'U')",
             "procedures" when esquema == "sys" => $"(SELECT * FROM {SysObjects(b)} AS o WHERE o.xtype = 'P')",
             "syscolumns" or "columns" => SysColumns(b),
+            "sysindexes" or "indexes" => $"(SELECT {Oid("s.table_name", b)} AS id, {Oid("s.table_name", b)} AS object_id, {NomeRestricao("s.index_name", "s.table_name")} AS name, " +
+                $"IF(s.index_name = 'PRIMARY', 1, 2) AS indid, IF(s.index_name = 'PRIMARY', 1, 0) AS is_primary_key, 1 - MIN(s.non_unique) AS is_unique FROM information_schema.statistics s WHERE s.table_schema = {b} GROUP BY s.table_name, s.index_name)",
+            "syscomments" => $"(SELECT {Oid("p.nome", b)} AS id, p.texto AS text, 1 AS colid FROM tds.procedimentos p WHERE p.banco = {b})",
+            "systypes" or "types" => "(SELECT 'int' AS name, 56 AS xtype, 56 AS xusertype, 4 AS length UNION ALL SELECT 'bigint', 127, 127, 8 UNION ALL SELECT 'smallint', 52, 52, 2 " +
+                "UNION ALL SELECT 'tinyint', 48, 48, 1 UNION ALL SELECT 'bit', 104, 104, 1 UNION ALL SELECT 'decimal', 106, 106, 17 UNION ALL SELECT 'float', 62, 62, 8 " +
+                "UNION ALL SELECT 'real', 59, 59, 4 UNION ALL SELECT 'datetime', 61, 61, 8 UNION ALL SELECT 'date', 40, 40, 3 UNION ALL SELECT 'time', 41, 41, 5 " +
+                "UNION ALL SELECT 'char', 175, 175, 8000 UNION ALL SELECT 'varchar', 167, 167, 8000 UNION ALL SELECT 'nvarchar', 231, 231, 8000 UNION ALL SELECT 'ntext', 99, 99, 16 " +
+                "UNION ALL SELECT 'image', 34, 34, 16 UNION ALL SELECT 'varbinary', 165, 165, 8000)",
             "sysdatabases" or "databases" => Bancos($"s.schema_name AS name, {Oid("s.schema_name", "''")} AS dbid, {Oid("s.schema_name", "''")} AS database_id, {Arquivo} AS filename, 0 AS status, 80 AS cmptlevel"),
             "sysaltfiles" or "master_files" => Bancos($"{Oid("s.schema_name", "''")} AS dbid, {Oid("s.schema_name", "''")} AS database_id, 1 AS fileid, s.schema_name AS name, {Arquivo} AS filename, {Arquivo} AS physical_name"),
             _ => null

@@ -330,6 +330,7 @@ class Executor : IDisposable
             bool calculada = string.IsNullOrEmpty(d.BaseColumnName);
             int k = i;
             if (tipo == typeof(ulong) || tipo == typeof(uint)) tipo = typeof(long);
+            if (tr.Forcados.TryGetValue(d.ColumnName, out var forcado)) { tipo = forcado; calculada = false; }
             if (calculada && (tipo == typeof(long) || tipo == typeof(decimal) && (d.NumericScale ?? 0) == 0)
                 && rows.All(x => x[k] is DBNull || Convert.ToDecimal(x[k]) is var n && n == Math.Truncate(n) && n >= int.MinValue && n <= int.MaxValue))
                 tipo = typeof(int);
@@ -757,7 +758,7 @@ class Executor : IDisposable
             sb.Append(" NOT NULL AUTO_INCREMENT");
             extras.Add("KEY (" + Tradutor.Q(c.ColumnIdentifier.Value) + ")");
         }
-        sb.Append(" COMMENT ").Append(Tradutor.L(Fonte(c.DataType).ToLowerInvariant()));
+        sb.Append(" COMMENT ").Append(Tradutor.L(Fonte(c.DataType).Replace("[", "").Replace("]", "").ToLowerInvariant()));
         return sb.ToString();
     }
 
@@ -831,7 +832,7 @@ class Executor : IDisposable
                     var atual2 = Colunas(ac.SchemaObjectName.BaseIdentifier.Value).GetValueOrDefault(ac.ColumnIdentifier.Value, "");
                     string nulo = ac.AlterTableAlterColumnOption == AlterTableAlterColumnOption.NotNull ? " NOT NULL" : ac.AlterTableAlterColumnOption == AlterTableAlterColumnOption.Null ? " NULL" : "";
                     sql = $"ALTER TABLE {tr.Nome(ac.SchemaObjectName)} MODIFY COLUMN {Tradutor.Q(ac.ColumnIdentifier.Value)} {Tipos.Ddl(ac.DataType)}{nulo}" +
-                        (atual2.EndsWith(" identity") ? " AUTO_INCREMENT" : "") + " COMMENT " + Tradutor.L(Fonte(ac.DataType).ToLowerInvariant());
+                        (atual2.EndsWith(" identity") ? " AUTO_INCREMENT" : "") + " COMMENT " + Tradutor.L(Fonte(ac.DataType).Replace("[", "").Replace("]", "").ToLowerInvariant());
                     break;
                 }
             case AlterTableDropTableElementStatement ad:

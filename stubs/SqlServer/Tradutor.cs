@@ -18,6 +18,14 @@ class Tradutor : TSqlFragmentVisitor
     readonly HashSet<TSqlFragment> vistos = new();
     public readonly Dictionary<string, string> Apelidos = new(StringComparer.OrdinalIgnoreCase);
     public Dictionary<string, string> Parametros = new(StringComparer.OrdinalIgnoreCase);
+    /// <summary>Result columns whose T-SQL type MariaDB cannot give (CAST(x AS bit)), by name.</summary>
+    public readonly Dictionary<string, Type> Forcados = new(StringComparer.OrdinalIgnoreCase);
+
+    void Forcar(string coluna, ScalarExpression e)
+    {
+        var tipo = e switch { CastCall c => c.DataType, ConvertCall c => c.DataType, _ => null };
+        if (tipo != null && Tipos.Nome(tipo) == "bit") Forcados[coluna] = typeof(bool);
+    }
 
     public Tradutor(TSqlFragment raiz, Executor ex)
     {
@@ -121,16 +129,30 @@ class Tradutor : TSqlFragmentVisitor
         for (int i = 0; i < q.SelectElements.Count; i++)
             if (q.SelectElements[i] is SelectScalarExpression s && s.ColumnName == null && s.Expression is not ColumnReferenceExpression)
             {
-                int n = i; Regra(s, () => T(s.Expression) + " AS " + Q("__sem_nome" + n));
+                int n = i; Forcar("__sem_nome" + n, s.Expression);
+                Regra(s, () => T(s.Expression) + " AS " + Q("__sem_nome" + n));
             }
+        for (int i = 1; i < q.SelectElements.Count; i++)
+            if (q.SelectElements[i] is SelectStarExpression st && st.Qualifier == null && q.FromClause != null)
+                Regra(st, () => string.Join(", ", q.FromClause.TableReferences.SelectMany(Nomes).Select(n => Q(n) + ".*")));
         if (q.TopRowFilter == null) return;
         var top = q.TopRowFilter;
         Regra(top, () => "");
         if (!top.Percent) Regra(q, () => T(q) + " LIMIT " + T(top.Expression));
     }
 
+    static IEnumerable<string> Nomes(TableReference t) => t switch
+    {
+        NamedTableReference n => new[] { n.Alias?.Value ?? n.SchemaObject.BaseIdentifier.Value },
+        JoinTableReference j => Nomes(j.FirstTableReference).Concat(Nomes(j.SecondTableReference)),
+        JoinParenthesisTableReference p => Nomes(p.Join),
+        TableReferenceWithAlias a when a.Alias != null => new[] { a.Alias.Value },
+        _ => Array.Empty<string>()
+    };
+
     public override void Visit(SelectScalarExpression s)
     {
+        if (s.ColumnName != null) Forcar(s.ColumnName.Value, s.Expression);
         if (s.ColumnName != null) Regra(s, () => T(s.Expression) + " AS " + Q(s.ColumnName.Value));
     }
 
@@ -360,6 +382,7 @@ class Tradutor : TSqlFragmentVisitor
             "OBJECT_NAME" => () => $"(SELECT name FROM {Catalogo.SysObjects()} AS o WHERE o.id = {A(0)})",
             "DB_ID" => () => a.Count == 0 ? Catalogo.Oid("DATABASE()", "") : Catalogo.Oid(A(0), ""),
             "SERVERPROPERTY" => () => L(Parte(a[0]).ToLowerInvariant() switch { "productversion" => "10.50.1600.1", "edition" => "Express Edition", "machinename" or "servername" => Servidor.Nome, _ => "" }),
+            "DATABASEPROPERTYEX" or "DATABASEPROPERTY" => () => L(Parte(a[1]).ToLowerInvariant() switch { "recovery" => "SIMPLE", "status" => "ONLINE", "collation" => "SQL_Latin1_General_CP1_CI_AS", "updateability" => "READ_WRITE", "useraccess" => "MULTI_USER", _ => "" }),
             "ERROR_MESSAGE" => () => ex.Global("@@ERROR_MESSAGE", this),
             "ERROR_NUMBER" => () => ex.Global("@@ERROR", this),
             _ => null
