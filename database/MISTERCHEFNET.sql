@@ -42,6 +42,7 @@ CONSTRAINT [PK_Adicionais] PRIMARY KEY ([Contador])
 )
 GO
 CREATE TABLE [Adicional] (
+[Codigo Produto] float NULL,
 [Codigo Especial] int NULL,
 [Loja] int NULL,
 [Operador] varchar(100) NULL,
@@ -50,7 +51,6 @@ CREATE TABLE [Adicional] (
 [Codigo] float NULL,
 [Codigo Composto] int NULL,
 [Config Loja] int NULL,
-[Codigo Produto] float NULL,
 [Código Adicional] int NULL,
 [Abate Produto Happy Hour] varchar(100) NULL,
 [Atualizacao Preço] decimal(18,4) NULL,
@@ -249,6 +249,7 @@ CREATE TABLE [Bairros] (
 )
 GO
 CREATE TABLE [Balcao Pendente] (
+[Cupom] decimal(18,4) NULL,
 [arz Destino] decimal(18,4) NULL,
 [Cupom Tela Balcao] decimal(18,4) NULL,
 [Contador Inteiros] int NULL,
@@ -281,7 +282,7 @@ CREATE TABLE [BancosBacen] (
 )
 GO
 CREATE TABLE [BandeirasCartao] (
-[Tef] decimal(18,4) NULL,
+[Tef] bit NULL DEFAULT 0,
 [CodigoBandeira] int NULL,
 [Descricao] varchar(255) NULL
 )
@@ -307,6 +308,7 @@ CREATE TABLE [Cadastro Portaria] (
 [Operador] varchar(100) NULL,
 [Quantidade] decimal(18,4) NULL,
 [Preço] decimal(18,4) NULL,
+[Nome] varchar(100) NULL,
 [DDD] varchar(100) NULL,
 [Telefone] varchar(20) NULL,
 [Formata Texto Dados Minusculo] varchar(255) NULL,
@@ -319,7 +321,6 @@ CREATE TABLE [Cadastro Portaria] (
 [Codigo] float NULL,
 [Novo] bit NULL DEFAULT 0,
 [Cartao] decimal(18,4) NULL,
-[Nome] varchar(100) NULL,
 [Nascimento] datetime NULL,
 [Limite] decimal(18,4) NULL,
 [Cliente] varchar(100) NULL,
@@ -334,6 +335,7 @@ CREATE TABLE [Cadastro Portaria] (
 [Pre Pago] bit NULL DEFAULT 0,
 [Maior18] bit NULL DEFAULT 0,
 [Ativado] bit NULL DEFAULT 0,
+[Campo BD] varchar(100) NULL,
 [Texto Busca] varchar(255) NULL,
 [item Busca Loja] int NULL,
 [My Texto SQL] varchar(255) NULL,
@@ -341,10 +343,13 @@ CREATE TABLE [Cadastro Portaria] (
 [Config Loja] int NULL,
 [Nome Campo] varchar(100) NULL,
 [Busca] varchar(100) NULL,
+[Modo Busca Tela] varchar(100) NULL,
 [x SQL] varchar(255) NULL,
 [SQL] text NULL,
 [criterio] varchar(100) NULL,
+[Campo Busca] varchar(100) NULL,
 [codigo Loja] int NULL,
+[tipo] int NULL,
 [Bairro] varchar(100) NULL,
 [CGC] varchar(100) NULL,
 [CPF] varchar(20) NULL,
@@ -370,13 +375,13 @@ CREATE TABLE [Cadastro Portaria] (
 )
 GO
 CREATE TABLE [Cadastro Ruas] (
+[Bairro] varchar(100) NULL,
 [CEP] varchar(10) NULL,
 [RD ColReg] varchar(100) NULL,
 [C Texto] varchar(255) NULL,
 [Config Usuario Nome] varchar(100) NULL,
 [null] varchar(100) NULL,
 [Codigo] float NULL,
-[BAIRRO] varchar(100) NULL,
 [CIDADE] varchar(100) NULL,
 [Contador] int IDENTITY(1,1) NOT NULL,
 [NOME_RUA] varchar(100) NULL,
@@ -387,7 +392,7 @@ CREATE TABLE [Cadastro Ruas] (
 [UF] varchar(2) NULL,
 [IBGE Cidade] varchar(100) NULL,
 [IBGE UF] varchar(2) NULL,
-[c Box Pesquisa] varchar(100) NULL,
+[Pesquisa] varchar(100) NULL,
 [Busca Rapida] decimal(18,4) NULL,
 CONSTRAINT [PK_Cadastro Ruas] PRIMARY KEY ([Contador])
 )
@@ -405,11 +410,11 @@ CREATE TABLE [Caixa] (
 [Número Pessoas] int NULL,
 [Período] varchar(100) NULL,
 [Mesa] int NULL,
-[Sangria] decimal(18,4) NULL,
+[Sangria] bit NULL DEFAULT 0,
 [Ticket] decimal(18,4) NULL,
 [Cartão] decimal(18,4) NULL,
-[Repique] decimal(18,4) NULL,
-[Crédito Pendura] decimal(18,4) NULL,
+[Repique] bit NULL DEFAULT 0,
+[Crédito Pendura] bit NULL DEFAULT 0,
 [Setor] varchar(100) NULL,
 [Valor Maior] decimal(18,4) NULL,
 [Caixa Local] varchar(100) NULL,
@@ -435,23 +440,23 @@ CREATE TABLE [Caixa Local] (
 [tipo pagamento] varchar(100) NULL,
 [Loja] int NULL,
 [Data Movimento] datetime NULL,
-[sangria] decimal(18,4) NULL,
+[sangria] bit NULL DEFAULT 0,
 [valor total] decimal(18,4) NULL,
-[crédito pendura] decimal(18,4) NULL,
+[crédito pendura] bit NULL DEFAULT 0,
 [coo] int NULL,
 [ordem nota fiscal] int NULL,
 [nº caixa] varchar(100) NULL,
-[repique] decimal(18,4) NULL,
-[cartão] decimal(18,4) NULL,
-[ticket] decimal(18,4) NULL,
+[repique] bit NULL DEFAULT 0,
+[cartão] bit NULL DEFAULT 0,
+[ticket] bit NULL DEFAULT 0,
 [Data Operação] datetime NULL,
 [Valor Líquido] decimal(18,4) NULL,
 [Data Caixa] datetime NULL,
 [Nº Fechamento] int NULL,
 [Data Vencimento] datetime NULL,
 [Período] varchar(100) NULL,
-[Entrega_Programada] decimal(18,4) NULL,
-[Sinal] decimal(18,4) NULL,
+[Entrega_Programada] bit NULL DEFAULT 0,
+[Sinal] bit NULL DEFAULT 0,
 [Setor] varchar(100) NULL,
 [Gravar em Moviment] varchar(100) NULL,
 [Número Pessoas] int NULL,
@@ -462,22 +467,22 @@ CREATE TABLE [Caixa Local] (
 [Mesa] int NULL,
 [CAIXA LOCAL] varchar(100) NULL,
 [NUMEROSERIEECF] int NULL,
-[Informativo_Cancelamento] decimal(18,4) NULL,
-[GerouContasAPagarPedidosOnline] decimal(18,4) NULL,
-[ComissaoPedidosOnline] decimal(18,4) NULL,
+[Informativo_Cancelamento] bit NULL DEFAULT 0,
+[GerouContasAPagarPedidosOnline] bit NULL DEFAULT 0,
+[ComissaoPedidosOnline] bit NULL DEFAULT 0,
 [Caixa] int NULL
 )
 GO
 CREATE TABLE [Caixa XML Enviado] (
 [Data] datetime NULL,
 [Loja] int NULL,
-[Weekly] decimal(18,4) NULL
+[Weekly] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Caixas em Uso] (
 [Data Caixa] datetime NULL,
 [Numero Caixa] int NULL,
-[Em Processo] decimal(18,4) NULL,
+[Em Processo] bit NULL DEFAULT 0,
 [Nome Caixa] varchar(100) NULL,
 [Entrada] decimal(18,4) NULL,
 [Nº Cupom] int NULL,
@@ -582,8 +587,8 @@ GO
 CREATE TABLE [Cartões Pagos] (
 [Cartão] decimal(18,4) NULL,
 [Valor Consumação] decimal(18,4) NULL,
-[Homem] decimal(18,4) NULL,
-[Consumação] decimal(18,4) NULL,
+[Homem] bit NULL DEFAULT 0,
+[Consumação] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL,
 [Loja] int NULL,
 [Periodo] varchar(100) NULL,
@@ -601,7 +606,7 @@ CREATE TABLE [cep] (
 [CIDADE] varchar(100) NULL,
 [Bairro] varchar(100) NULL,
 [Taxa de Entrega] decimal(18,4) NULL,
-[Atualizado] decimal(18,4) NULL,
+[Atualizado] bit NULL DEFAULT 0,
 [Nova] varchar(100) NULL,
 [Taxa] decimal(18,4) NULL,
 [de] varchar(100) NULL,
@@ -610,7 +615,7 @@ CREATE TABLE [cep] (
 [UF] varchar(2) NULL,
 [Observação] varchar(255) NULL,
 [Operador] varchar(100) NULL,
-[Mapa] decimal(18,4) NULL,
+[Mapa] bit NULL DEFAULT 0,
 [IBGE UF] varchar(2) NULL,
 [IBGE Cidade] varchar(100) NULL
 )
@@ -657,7 +662,7 @@ CREATE TABLE [Clientes] (
 [DDD] varchar(100) NULL,
 [Código] int IDENTITY(1,1) NOT NULL,
 [Cliente] varchar(100) NULL,
-[Novo] decimal(18,4) NULL,
+[Novo] bit NULL DEFAULT 0,
 [Pontos] varchar(100) NULL,
 [Tipo] int NULL,
 [Código Externo] int NULL,
@@ -668,7 +673,7 @@ CREATE TABLE [Clientes] (
 [Última Visita] datetime NULL,
 [Visitas] varchar(100) NULL,
 [Pontos Acumulados] varchar(100) NULL,
-[Deletado] decimal(18,4) NULL,
+[Deletado] bit NULL DEFAULT 0,
 [Movimentação] varchar(100) NULL,
 [M] varchar(100) NULL,
 [Fax] varchar(20) NULL,
@@ -676,11 +681,11 @@ CREATE TABLE [Clientes] (
 [CPF] varchar(20) NULL,
 [Texto Sugestão] varchar(255) NULL,
 [Nome Empresa] varchar(100) NULL,
-[Automatico] decimal(18,4) NULL,
+[Automatico] bit NULL DEFAULT 0,
 [Licença] varchar(100) NULL,
 [CGC] varchar(100) NULL,
 [Taxa de Entrega] decimal(18,4) NULL,
-[Atualizado] decimal(18,4) NULL,
+[Atualizado] bit NULL DEFAULT 0,
 [Nova] varchar(100) NULL,
 [Taxa] decimal(18,4) NULL,
 [de] varchar(100) NULL,
@@ -735,7 +740,6 @@ CREATE TABLE [Clientes] (
 [numero_nf] int NULL,
 [totalizador] decimal(18,4) NULL,
 [Código Loja] int NULL,
-[Cartao Credito] decimal(18,4) NULL,
 [Taxa Entraga] decimal(18,4) NULL,
 [GUID] varchar(50) NULL,
 [Observacao Bloqueia] varchar(255) NULL,
@@ -756,7 +760,7 @@ CONSTRAINT [PK_Clientes] PRIMARY KEY ([Código])
 )
 GO
 CREATE TABLE [Clientes Local] (
-[Novo] decimal(18,4) NULL,
+[Novo] bit NULL DEFAULT 0,
 [IBGE UF] varchar(2) NULL,
 [Estado] varchar(50) NULL,
 [IBGE Municipio] decimal(18,4) NULL,
@@ -768,7 +772,7 @@ CREATE TABLE [Coletores] (
 [Código Garçom] int NULL,
 [Data] datetime NULL,
 [Setor] varchar(100) NULL,
-[X64] decimal(18,4) NULL,
+[X64] bit NULL DEFAULT 0,
 [Mesa Agrupada] varchar(100) NULL,
 [Cobrar Serviço] bit NULL DEFAULT 0,
 [Contador Inteiros] int NULL,
@@ -818,11 +822,11 @@ GO
 CREATE TABLE [CombosVendidos local] (
 [ID] int IDENTITY(1,1) NOT NULL,
 [ControleCombo] int NULL,
-[NSU] decimal(18,4) NULL,
+[NSU] bit NULL DEFAULT 0,
 [NumLoja] int NULL,
 [NumSerieECF] varchar(100) NULL,
 [COO] int NULL,
-[CupomFiscal] decimal(18,4) NULL,
+[CupomFiscal] bit NULL DEFAULT 0,
 [NFe] varchar(100) NULL,
 [PED] varchar(100) NULL,
 [CNFM] varchar(100) NULL,
@@ -860,15 +864,15 @@ CREATE TABLE [Comissões] (
 [Valor] decimal(18,4) NULL,
 [Operador] varchar(100) NULL,
 [Período] varchar(100) NULL,
-[Repique] decimal(18,4) NULL,
-[Entrega] decimal(18,4) NULL,
+[Repique] bit NULL DEFAULT 0,
+[Entrega] bit NULL DEFAULT 0,
 [Balcão] varchar(100) NULL,
 [Loja] int NULL,
 [Nº Caixa] int NULL,
 [Data Caixa] datetime NULL,
 [Comissões Local] decimal(18,4) NULL,
 [C] varchar(100) NULL,
-[Retirada Balcão] decimal(18,4) NULL,
+[Retirada Balcão] bit NULL DEFAULT 0,
 [Tempo Total Entrega] decimal(18,4) NULL,
 [Tempo Entrega] int NULL,
 [Tempo Preparo] int NULL,
@@ -880,9 +884,9 @@ GO
 CREATE TABLE [Comissões Local] (
 [ValorPIS] decimal(18,4) NULL,
 [Valor] decimal(18,4) NULL,
-[Repique] decimal(18,4) NULL,
-[Entrega] decimal(18,4) NULL,
-[Entrega_Programada] decimal(18,4) NULL,
+[Repique] bit NULL DEFAULT 0,
+[Entrega] bit NULL DEFAULT 0,
+[Entrega_Programada] bit NULL DEFAULT 0,
 [Código Vendedor] int NULL,
 [Nº Cupom] int NULL,
 [Data Caixa] datetime NULL
@@ -1055,7 +1059,7 @@ CREATE TABLE [Conciliação de Caixa] (
 [Nº Caixa] int NULL,
 [Valor Banco Dados] decimal(18,4) NULL,
 [Valor Apurado] decimal(18,4) NULL,
-[Conciliado] decimal(18,4) NULL,
+[Conciliado] bit NULL DEFAULT 0,
 [Controle] int IDENTITY(1,1) NOT NULL,
 [Tipo Pagamento] varchar(100) NULL,
 [Valor Apurado Original] decimal(18,4) NULL,
@@ -1067,8 +1071,8 @@ CREATE TABLE [Conciliação de Caixa Local] (
 [Valor Banco Dados] decimal(18,4) NULL,
 [Valor Apurado Original] decimal(18,4) NULL,
 [Tipo Pagamento] varchar(100) NULL,
-[Informativo_Cancelamento] decimal(18,4) NULL,
-[Gravar em Moviment] decimal(18,4) NULL
+[Informativo_Cancelamento] bit NULL DEFAULT 0,
+[Gravar em Moviment] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [CONFIG_PEDIDO_VENDA] (
@@ -1202,10 +1206,10 @@ CREATE TABLE [Configurações Controles] (
 [GeraBlocoHMensal] varchar(100) NULL,
 [GeraBlocoHFev] varchar(100) NULL,
 [Obrigatoriedade_Regiao] bit NULL DEFAULT 0,
-[Bloqueia Produto] decimal(18,4) NULL DEFAULT 0,
-[Bloqueia Especial] decimal(18,4) NULL DEFAULT 0,
-[Bloqueia Motivo Almoxarifado] decimal(18,4) NULL DEFAULT 0,
-[Bloqueia Composição] decimal(18,4) NULL DEFAULT 0,
+[Bloqueia Produto] bit NULL DEFAULT 0,
+[Bloqueia Especial] bit NULL DEFAULT 0,
+[Bloqueia Motivo Almoxarifado] bit NULL DEFAULT 0,
+[Bloqueia Composição] bit NULL DEFAULT 0,
 [LancarDespedicioCancelamentoItem] varchar(100) NULL,
 [BaixarDespedicioFechamentoCaixa] bit NULL DEFAULT 0,
 [Bloqueia Unidades] varchar(100) NULL,
@@ -1341,7 +1345,7 @@ CREATE TABLE [Configurações Geral] (
 [Serie BNF] varchar(100) NULL,
 [Numero Inicio BNF] int NULL DEFAULT 0,
 [Numero Fim BNF] int NULL DEFAULT 0,
-[simples estadual] decimal(18,4) NULL DEFAULT 0,
+[simples estadual] bit NULL DEFAULT 0,
 [Bairro] varchar(100) NULL,
 [CFOP Cortesia] varchar(100) NULL,
 [CFOP Devolucao] varchar(100) NULL,
@@ -1374,7 +1378,7 @@ GO
 CREATE TABLE [Configurações Periféricos] (
 [Porta ECF] int NULL DEFAULT 0,
 [Modelo ECF] varchar(100) NULL,
-[Checar Venda Bruta] decimal(18,4) NULL DEFAULT 0,
+[Checar Venda Bruta] bit NULL DEFAULT 0,
 [Caminho TEF Discado] varchar(255) NULL,
 [Caminho TEF Dedicado] varchar(255) NULL,
 [Número Vias TEF] int NULL DEFAULT 0,
@@ -1441,7 +1445,7 @@ CREATE TABLE [Configurações Rede] (
 )
 GO
 CREATE TABLE [Configurações Vendas] (
-[Regime Especial] decimal(18,4) NULL DEFAULT 0,
+[Regime Especial] bit NULL DEFAULT 0,
 [Aplicar Desconto Padrão Somente Subtotal] decimal(18,4) NULL DEFAULT 0,
 [Baixar Estoque On Line] varchar(100) NULL,
 [Bloquear Enter Para Mapa] varchar(100) NULL,
@@ -1567,8 +1571,8 @@ GO
 CREATE TABLE [Conta Corrente Assinada] (
 [Data Operação] datetime NULL,
 [Data Caixa] datetime NULL,
-[Entrada] decimal(18,4) NULL,
-[Saida] decimal(18,4) NULL,
+[Entrada] bit NULL DEFAULT 0,
+[Saida] bit NULL DEFAULT 0,
 [Saldo] decimal(18,4) NULL,
 [Nº Cupom] int NULL,
 [Nº Caixa] int NULL,
@@ -1578,15 +1582,15 @@ CREATE TABLE [Conta Corrente Assinada] (
 [Data Movimento] datetime NULL,
 [COO] int NULL,
 [Ordem Nota Fiscal] int NULL,
-[Deletado] decimal(18,4) NULL,
-[Gravar em Moviment] decimal(18,4) NULL,
-[Entrega_Programada] decimal(18,4) NULL,
+[Deletado] bit NULL DEFAULT 0,
+[Gravar em Moviment] bit NULL DEFAULT 0,
+[Entrega_Programada] bit NULL DEFAULT 0,
 [CANCELAMENTO_VINCULADO] varchar(100) NULL,
 [Código Cliente] int NULL,
 [Loja Cliente] varchar(100) NULL,
 [Nº Fechamento] int NULL,
 [N Controle] int NULL,
-[Pre Pago] decimal(18,4) NULL,
+[Pre Pago] bit NULL DEFAULT 0,
 [GuidNfe] varchar(50) NULL,
 [Limite] varchar(100) NULL,
 [Nome Cliente] varchar(100) NULL,
@@ -1707,12 +1711,12 @@ CREATE TABLE [Contas a Pagar] (
 [Loja] int NULL,
 [Histórico1] varchar(255) NULL,
 [N Controle Recebimento] int NULL,
-[Deletado] decimal(18,4) NULL,
-[Pagamento] decimal(18,4) NULL,
+[Deletado] bit NULL DEFAULT 0,
+[Pagamento] bit NULL DEFAULT 0,
 [Data Vencimento] datetime NULL,
 [C] varchar(100) NULL,
 [Valor] decimal(18,4) NULL,
-[Compra] decimal(18,4) NULL,
+[Compra] bit NULL DEFAULT 0,
 [Nº Pedido] int NULL,
 [Plano de Contas] varchar(100) NULL,
 [Plano de Contas2] varchar(100) NULL,
@@ -1843,11 +1847,11 @@ CREATE TABLE [Controle Tablita] (
 )
 GO
 CREATE TABLE [ControleRemessaDebitoAutomatico] (
-[Conciliado] decimal(18,4) NULL,
+[Conciliado] bit NULL DEFAULT 0,
 [NumeroSequencialArquivoRetorno] int NULL,
 [DataConciliacao] datetime NULL,
 [NumeroDocumento] int NULL,
-[Cancelamento] decimal(18,4) NULL,
+[Cancelamento] bit NULL DEFAULT 0,
 [NumeroSequencialArquivo] int NULL,
 [CodigoConvenio] int NULL,
 [DigitoConvenio] varchar(100) NULL,
@@ -1900,7 +1904,7 @@ GO
 CREATE TABLE [CST] (
 [Código CST] int NULL,
 [Nome CST] varchar(100) NULL,
-[CSOSN_Entrada] decimal(18,4) NULL,
+[CSOSN_Entrada] bit NULL DEFAULT 0,
 [Data Atualização] datetime NULL,
 [Operador] varchar(100) NULL
 )
@@ -1947,7 +1951,7 @@ CREATE TABLE [Descontos] (
 [Descontos Local] decimal(18,4) NULL,
 [D] varchar(100) NULL,
 [Código Validador] int NULL,
-[Cortesia] decimal(18,4) NULL
+[Cortesia] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Descontos Local] (
@@ -1961,7 +1965,7 @@ GO
 CREATE TABLE [Descontos Tipos] (
 [Código Validador] int NULL,
 [Código Desconto] decimal(18,4) NULL,
-[Todos Subgrupos] decimal(18,4) NULL,
+[Todos Subgrupos] bit NULL DEFAULT 0,
 [Nome Desconto] varchar(100) NULL,
 [Reais] varchar(100) NULL,
 [Valor Desconto] decimal(18,4) NULL,
@@ -2024,7 +2028,7 @@ CREATE TABLE [ECF Item Log] (
 [COO] int NULL,
 [Tributo] varchar(100) NULL,
 [Aliquota] decimal(18,4) NULL,
-[PED] decimal(18,4) NULL,
+[PED] bit NULL DEFAULT 0,
 [CFOP] varchar(50) NULL,
 [Nº Serie ECF] varchar(100) NULL,
 [Código Item] float NULL,
@@ -2036,8 +2040,8 @@ CREATE TABLE [ECF Item Log] (
 [Serie] varchar(50) NULL,
 [ECF] varchar(100) NULL,
 [Numero Item] int NULL,
-[Cupom Fiscal] decimal(18,4) NULL,
-[CNFM] decimal(18,4) NULL,
+[Cupom Fiscal] bit NULL DEFAULT 0,
+[CNFM] bit NULL DEFAULT 0,
 [CCF] int NULL,
 [NFCE] varchar(100) NULL,
 [PIS_TIPO_CALCULO] decimal(18,4) NULL,
@@ -2069,7 +2073,7 @@ CREATE TABLE [ECF Item Log Local] (
 [COO] int NULL,
 [Tributo] varchar(100) NULL,
 [Aliquota] decimal(18,4) NULL,
-[PED] decimal(18,4) NULL,
+[PED] bit NULL DEFAULT 0,
 [CFOP] varchar(50) NULL,
 [Nº Serie ECF] varchar(100) NULL,
 [Código Item] float NULL,
@@ -2081,8 +2085,8 @@ CREATE TABLE [ECF Item Log Local] (
 [Serie] varchar(50) NULL,
 [ECF] varchar(100) NULL,
 [Numero Item] int NULL,
-[Cupom Fiscal] decimal(18,4) NULL,
-[CNFM] decimal(18,4) NULL,
+[Cupom Fiscal] bit NULL DEFAULT 0,
+[CNFM] bit NULL DEFAULT 0,
 [CCF] int NULL,
 [Nº ECF] int NULL,
 [Nº Caixa] int NULL,
@@ -2111,21 +2115,21 @@ CREATE TABLE [ECF Item Log Local] (
 GO
 CREATE TABLE [ECF Log] (
 [CCF] int NULL,
-[NFCe] decimal(18,4) NULL,
+[NFCe] bit NULL DEFAULT 0,
 [Num_Serie_NF] decimal(18,4) NULL,
 [Nº Loja] int NULL,
 [coo] int NULL,
 [num_cupom] varchar(100) NULL,
 [nº caixa] varchar(100) NULL,
-[cupom fiscal] decimal(18,4) NULL,
-[nf-e] decimal(18,4) NULL,
-[cnfm] decimal(18,4) NULL,
+[cupom fiscal] bit NULL DEFAULT 0,
+[nf-e] bit NULL DEFAULT 0,
+[cnfm] bit NULL DEFAULT 0,
 [DATA MOVIMENTO] datetime NULL,
 [Nº Serie ECF] varchar(100) NULL,
 [Cancelado] varchar(100) NULL,
-[Emitido] decimal(18,4) NULL,
+[Emitido] bit NULL DEFAULT 0,
 [Nº ECF] int NULL,
-[Suprimento] decimal(18,4) NULL,
+[Suprimento] bit NULL DEFAULT 0,
 [Acrescimo Subtotal] decimal(18,4) NULL,
 [ALTERANDO] varchar(100) NULL,
 [O] varchar(100) NULL,
@@ -2145,7 +2149,7 @@ CREATE TABLE [ECF Log] (
 [SUBTOTAL DOCUMENTO] decimal(18,4) NULL,
 [DESCONTO SUBTOTAL] decimal(18,4) NULL,
 [CPF/CNPJ] varchar(20) NULL,
-[PED] decimal(18,4) NULL,
+[PED] bit NULL DEFAULT 0,
 [Total Documento] decimal(18,4) NULL,
 [chave_nfe] varchar(255) NULL,
 [GuidNfe] varchar(50) NULL,
@@ -2172,8 +2176,6 @@ CREATE TABLE [ECF Log] (
 [ValorPIS] decimal(18,4) NULL,
 [BaseCalculoPIS] decimal(18,4) NULL,
 [CST PIS] decimal(18,4) NULL,
-[PIS TIPO CALCULO] decimal(18,4) NULL,
-[PIS VALOR] decimal(18,4) NULL,
 [PIS PERCENTUAL] decimal(18,4) NULL,
 [TIPO ITEM] int NULL,
 [CST COFINS] decimal(18,4) NULL,
@@ -2183,42 +2185,38 @@ CREATE TABLE [ECF Log] (
 [TIPO EMISSAO] datetime NULL,
 [CSOSN] varchar(100) NULL,
 [BC_ICMSST_Entrada] decimal(18,4) NULL,
-[Valor_ICMSST_Entrada] decimal(18,4) NULL,
 [Cod_Fornecedor_ST] int NULL,
 [NF_Fornec_ST] varchar(100) NULL,
-[Serie_NF_ST] varchar(100) NULL,
 [Gravar em Moviment] varchar(100) NULL,
 [Aliquota] decimal(18,4) NULL,
-[BaseCalculoICMS] decimal(18,4) NULL,
 [BaseCalculoFinalICMS] decimal(18,4) NULL,
 [ValorICMS] decimal(18,4) NULL,
 [PER REDUCAO BC ICMS] decimal(18,4) NULL,
 [AliquotaCredito] decimal(18,4) NULL,
 [CreditoICMS] decimal(18,4) NULL,
 [BaseCalcCOFINS] decimal(18,4) NULL,
-[ValorCOFINS] decimal(18,4) NULL,
 [MovimentaEstoque] decimal(18,4) NULL,
 [GuidVenda] varchar(50) NULL
 )
 GO
 CREATE TABLE [ECF Log Local] (
 [CCF] int NULL,
-[NFCe] decimal(18,4) NULL,
+[NFCe] bit NULL DEFAULT 0,
 [Num_Serie_NF] decimal(18,4) NULL,
 [Nº Loja] int NULL,
 [coo] int NULL,
 [num_cupom] varchar(100) NULL,
 [nº caixa] varchar(100) NULL,
-[cupom fiscal] decimal(18,4) NULL,
-[nf-e] decimal(18,4) NULL,
-[cnfm] decimal(18,4) NULL,
+[cupom fiscal] bit NULL DEFAULT 0,
+[nf-e] bit NULL DEFAULT 0,
+[cnfm] bit NULL DEFAULT 0,
 [DATA MOVIMENTO] datetime NULL,
 [Nº Serie ECF] varchar(100) NULL,
 [Cancelado] varchar(100) NULL,
 [chave_nfe] varchar(255) NULL,
-[Emitido] decimal(18,4) NULL,
+[Emitido] bit NULL DEFAULT 0,
 [Nº ECF] int NULL,
-[Suprimento] decimal(18,4) NULL,
+[Suprimento] bit NULL DEFAULT 0,
 [Acrescimo Subtotal] decimal(18,4) NULL,
 [ALTERANDO] varchar(100) NULL,
 [O] varchar(100) NULL,
@@ -2239,7 +2237,7 @@ CREATE TABLE [ECF Log Local] (
 [DESCONTO SUBTOTAL] decimal(18,4) NULL,
 [Data/Hora Emissao] datetime NULL,
 [CPF/CNPJ] varchar(20) NULL,
-[PED] decimal(18,4) NULL,
+[PED] bit NULL DEFAULT 0,
 [statusnfce] int NULL,
 [GuidNFe] varchar(50) NULL,
 [GuidVenda] varchar(50) NULL,
@@ -2378,7 +2376,7 @@ CREATE TABLE [Estoque] (
 [Unidade] varchar(100) NULL,
 [Unidade Compra] varchar(100) NULL,
 [Tecla Terminal] varchar(100) NULL,
-[Processado] decimal(18,4) NULL,
+[Processado] bit NULL DEFAULT 0,
 [Tributo] varchar(100) NULL,
 [Imposto] decimal(18,4) NULL,
 [Código Referência] varchar(100) NULL,
@@ -2402,15 +2400,15 @@ CREATE TABLE [Estoque] (
 [CST_COFINS] varchar(100) NULL,
 [Movimentação] varchar(100) NULL,
 [m] varchar(100) NULL,
-[Integracao Digitot] decimal(18,4) NULL,
+[Integracao Digitot] bit NULL DEFAULT 0,
 [CodServicoAbrasf] decimal(18,4) NULL,
 [IndicadorExigibilidadeISS] varchar(100) NULL,
 [IndicadorIncentivoFiscal] bit NULL DEFAULT 0,
 [Pesável] bit NULL DEFAULT 0,
-[Contabilizar_Ticket_medio] decimal(18,4) NULL,
+[Contabilizar_Ticket_medio] bit NULL DEFAULT 0,
 [Auditoria] bit NULL DEFAULT 0,
-[Produto Happy Hour] decimal(18,4) NULL,
-[Abate Produto Happy Hour] decimal(18,4) NULL,
+[Produto Happy Hour] bit NULL DEFAULT 0,
+[Abate Produto Happy Hour] bit NULL DEFAULT 0,
 [Codigo Happy Hour] int NULL,
 [Código] int NULL,
 [Produto] varchar(100) NULL,
@@ -2430,7 +2428,7 @@ CREATE TABLE [Estoque] (
 [Ordem Mais Vendidos] int NULL,
 [Novo Preço] decimal(18,4) NULL,
 [Atualizacao Preço] datetime NULL,
-[Atualização não Exibir no Cardápio] decimal(18,4) NULL,
+[Atualização não Exibir no Cardápio] bit NULL DEFAULT 0,
 [Data Atualização não Exibir no Cardápio] datetime NULL,
 [Margem Lucro] decimal(18,4) NULL,
 [Tempo Adicional Entrega] int NULL,
@@ -2472,31 +2470,31 @@ CREATE TABLE [Estoque] (
 [Quantidade Venda] decimal(18,4) NULL,
 [Local] varchar(100) NULL,
 [Impressão] varchar(100) NULL,
-[Encomendado] decimal(18,4) NULL,
+[Encomendado] bit NULL DEFAULT 0,
 [Promo Preço] decimal(18,4) NULL,
-[Promo Habilitado] decimal(18,4) NULL,
+[Promo Habilitado] bit NULL DEFAULT 0,
 [Promo Data Inicio] datetime NULL,
 [Promo Data Fim] datetime NULL,
 [Promo Hora Inicio] varchar(100) NULL,
 [Promo Hora Fim] varchar(100) NULL,
 [Promo Percentual] decimal(18,4) NULL,
-[Exige Observação] decimal(18,4) NULL,
-[Integracao Chopp Control] decimal(18,4) NULL,
-[Inventario no Fechamento] decimal(18,4) NULL,
-[Menor de Idade] decimal(18,4) NULL,
+[Exige Observação] bit NULL DEFAULT 0,
+[Integracao Chopp Control] bit NULL DEFAULT 0,
+[Inventario no Fechamento] bit NULL DEFAULT 0,
+[Menor de Idade] bit NULL DEFAULT 0,
 [Imprimir Monitor] bit NULL DEFAULT 0,
 [Nao Vendavel] bit NULL DEFAULT 0,
-[Promo Domingo] decimal(18,4) NULL,
-[Promo Segunda] decimal(18,4) NULL,
-[Promo Terça] decimal(18,4) NULL,
-[Promo Quarta] decimal(18,4) NULL,
-[Promo Quinta] decimal(18,4) NULL,
-[Promo Sexta] decimal(18,4) NULL,
-[Promo Sabado] decimal(18,4) NULL,
-[Vender Apenas em Promo] decimal(18,4) NULL,
-[Exibe Adicional] decimal(18,4) NULL,
-[Exibe Adicional em Cascata] decimal(18,4) NULL,
-[Um Adicional] decimal(18,4) NULL,
+[Promo Domingo] bit NULL DEFAULT 0,
+[Promo Segunda] bit NULL DEFAULT 0,
+[Promo Terça] bit NULL DEFAULT 0,
+[Promo Quarta] bit NULL DEFAULT 0,
+[Promo Quinta] bit NULL DEFAULT 0,
+[Promo Sexta] bit NULL DEFAULT 0,
+[Promo Sabado] bit NULL DEFAULT 0,
+[Vender Apenas em Promo] bit NULL DEFAULT 0,
+[Exibe Adicional] bit NULL DEFAULT 0,
+[Exibe Adicional em Cascata] bit NULL DEFAULT 0,
+[Um Adicional] bit NULL DEFAULT 0,
 [Nao Vender Adicional] bit NULL DEFAULT 0,
 [Quantidade Maxima Adicionais] decimal(18,4) NULL,
 [Bloquear Preço] decimal(18,4) NULL,
@@ -2732,9 +2730,7 @@ CREATE TABLE [Fechamento de Caixa] (
 [Sem Serviço] decimal(18,4) NULL,
 [Numero Sequencia] int NULL,
 [Loja Cliente] varchar(100) NULL,
-[Nº Cupom Central] int NULL,
 [Validador Desconto] decimal(18,4) NULL,
-[Operador Desconto] decimal(18,4) NULL,
 [Motivo Desconto] decimal(18,4) NULL,
 [Cliente Desconto] decimal(18,4) NULL,
 CONSTRAINT [PK_Fechamento de Caixa] PRIMARY KEY ([Contador])
@@ -2768,27 +2764,27 @@ CREATE TABLE [Folha_Inventario] (
 [data] datetime NULL,
 [codigo_produto] int NULL,
 [loja] int NULL,
-[inventariado] decimal(18,4) NULL,
+[inventariado] bit NULL DEFAULT 0,
 [Código Produto] float NULL,
 [Código Loja] int NULL,
 [Marcar] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [folha_Inventario_Local] (
-[deletar] decimal(18,4) NULL,
+[deletar] bit NULL DEFAULT 0,
 [saida_transferencia_loja] int NULL,
 [codigo_produto] int NULL,
 [data] datetime NULL,
 [loja] int NULL,
 [entrada_transferencia_loja] int NULL,
-[Inventariado] decimal(18,4) NULL,
+[Inventariado] bit NULL DEFAULT 0,
 [inventario] varchar(100) NULL,
 [contador] int IDENTITY(1,1) NOT NULL,
-[venda] decimal(18,4) NULL,
-[Entrada] decimal(18,4) NULL,
+[venda] bit NULL DEFAULT 0,
+[Entrada] bit NULL DEFAULT 0,
 [Custo] decimal(18,4) NULL,
-[saida_almoxarifado] decimal(18,4) NULL,
-[desperdicio] decimal(18,4) NULL,
+[saida_almoxarifado] bit NULL DEFAULT 0,
+[desperdicio] bit NULL DEFAULT 0,
 [ajuste] varchar(100) NULL,
 [custo_medio] decimal(18,4) NULL,
 [saldo_inicial] decimal(18,4) NULL,
@@ -2845,7 +2841,9 @@ CREATE TABLE [FTP] (
 [Tipo Acao] int NULL,
 [SQL] text NULL,
 [Data Inicio] datetime NULL,
-[Data Termino] datetime NULL
+[Data Termino] datetime NULL,
+[Erro Ftp] varchar(255) NULL,
+[Porta] int NULL
 )
 GO
 CREATE TABLE [Funcionários] (
@@ -2858,15 +2856,15 @@ CREATE TABLE [Funcionários] (
 [Comissão] varchar(100) NULL,
 [Repique] varchar(100) NULL,
 [Mão Touch Screen] varchar(100) NULL,
-[Perfil] decimal(18,4) NULL,
+[Perfil] bit NULL DEFAULT 0,
 [Cargo] varchar(100) NULL,
-[Acesso Tablita] decimal(18,4) NULL,
+[Acesso Tablita] bit NULL DEFAULT 0,
 [IBGE Estado] decimal(18,4) NULL,
 [Estado] varchar(50) NULL,
 [IBGE Cidade] varchar(100) NULL,
 [Cidade] varchar(100) NULL,
 [Habilitado] bit NULL DEFAULT 0,
-[Agente] decimal(18,4) NULL,
+[Agente] bit NULL DEFAULT 0,
 [Codigo] float NULL,
 [Forma de Pagamento] varchar(100) NULL,
 [Valor] decimal(18,4) NULL,
@@ -2916,7 +2914,7 @@ GO
 CREATE TABLE [G-ECF Comandos] (
 [G-Ecf Pagamentos] varchar(100) NULL,
 [Nsu] decimal(18,4) NULL,
-[ImpressaoBloqueada] decimal(18,4) NULL,
+[ImpressaoBloqueada] bit NULL DEFAULT 0,
 [Servidor G-ECF] varchar(100) NULL,
 [Finalizado] bit NULL DEFAULT 0,
 [Funcao] varchar(100) NULL,
@@ -2957,7 +2955,7 @@ CREATE TABLE [G-ECF Pagamentos] (
 [Numero Inicio] int NULL,
 [Numero Fim] int NULL,
 [Por Serial] varchar(100) NULL,
-[Consumacao] decimal(18,4) NULL,
+[Consumacao] bit NULL DEFAULT 0,
 [TaxaEntrega] decimal(18,4) NULL,
 [ValorTotalConta] decimal(18,4) NULL,
 [ValorSubTotalConta] decimal(18,4) NULL,
@@ -2995,7 +2993,7 @@ CREATE TABLE [Grupo Subgrupo] (
 [Exibir na Venda] bit NULL DEFAULT 0,
 [Grupo] varchar(100) NULL,
 [Loja] int NOT NULL,
-[Pedido Completo] decimal(18,4) NULL,
+[Pedido Completo] bit NULL DEFAULT 0,
 [Não] varchar(100) NULL,
 [foi] varchar(100) NULL,
 [possível] varchar(100) NULL,
@@ -3037,10 +3035,12 @@ CREATE TABLE [ImpressorasCodigos] (
 )
 GO
 CREATE TABLE [Imprime Monitor] (
+[codigo] float NULL,
 [produto] varchar(100) NULL,
 [observação] varchar(255) NULL,
 [deleta] bit NULL DEFAULT 0,
 [contador] int IDENTITY(1,1) NOT NULL,
+[m Esa] decimal(18,4) NULL,
 [terminal] int NULL,
 [View Setor BAR] varchar(100) NULL,
 [View Setor COPA] varchar(100) NULL,
@@ -3055,6 +3055,7 @@ CREATE TABLE [Imprime Monitor] (
 [Local Impressão] varchar(100) NULL,
 [Nome Produto] varchar(100) NULL,
 [Quantidade] decimal(18,4) NULL,
+[item Codigo] int NULL,
 [item Produto] varchar(100) NULL,
 [item Quantidade] decimal(18,4) NULL,
 [item Condimento] varchar(100) NULL,
@@ -3062,7 +3063,6 @@ CREATE TABLE [Imprime Monitor] (
 [Quantidade Produzida] decimal(18,4) NULL,
 [item Local] varchar(100) NULL,
 [item Apagado] bit NULL DEFAULT 0,
-[m Esa] decimal(18,4) NULL,
 [Entregar Mesa] int NULL,
 [Cupom Entrega] decimal(18,4) NULL,
 [Retirada Balcao] bit NULL DEFAULT 0,
@@ -3168,13 +3168,13 @@ CREATE TABLE [Livro Caixa] (
 [Saida] bit NULL DEFAULT 0,
 [Código Conta] int NULL,
 [Loja] int NULL,
-[Deletado] decimal(18,4) NULL,
+[Deletado] bit NULL DEFAULT 0,
 [Data Lançamento] datetime NULL,
 [Controle] int IDENTITY(1,1) NOT NULL,
 [GUID] varchar(50) NULL,
 [N Controle] int NULL,
 [N Controle Recebimento] int NULL,
-[Compensado] decimal(18,4) NULL,
+[Compensado] bit NULL DEFAULT 0,
 [Cheque] varchar(100) NULL,
 [Fornecedor] varchar(100) NULL,
 [Número Documento] int NULL,
@@ -3201,7 +3201,7 @@ CREATE TABLE [Livros Fiscais] (
 [Data Movimento] datetime NULL,
 [coo final] varchar(100) NULL,
 [tg final] varchar(100) NULL,
-[Gravar em Moviment] decimal(18,4) NULL,
+[Gravar em Moviment] bit NULL DEFAULT 0,
 [Nº Caixa] int NULL,
 [Nº Fechamento] int NULL,
 [Contador] int IDENTITY(1,1) NOT NULL,
@@ -3216,7 +3216,7 @@ GO
 CREATE TABLE [Livros Fiscais Local] (
 [Nº Fechamento] int NULL,
 [Nº Caixa] int NULL,
-[Gravar em Moviment] decimal(18,4) NULL,
+[Gravar em Moviment] bit NULL DEFAULT 0,
 [Loja] int NULL
 )
 GO
@@ -3263,12 +3263,12 @@ CREATE TABLE [Lojas] (
 [Taxa Propaganda] varchar(100) NULL,
 [Marcado] bit NULL DEFAULT 0,
 [Código] int NULL,
-[propria] decimal(18,4) NULL,
+[propria] bit NULL DEFAULT 0,
 [IBGE Estado] decimal(18,4) NULL,
 [usa_fli] bit NULL DEFAULT 0,
 [CRC_Contador] int NULL,
 [ID_MODELOLOJA] varchar(50) NULL,
-[Central] decimal(18,4) NULL,
+[Central] bit NULL DEFAULT 0,
 [Ultimo Envio] datetime NULL,
 [Ultima Atualização] varchar(100) NULL,
 [CRT] varchar(100) NULL,
@@ -3405,7 +3405,7 @@ CREATE TABLE [Mapa Resumo] (
 [Incidencia Desconto ISSQN] decimal(18,4) NULL,
 [CNPJ] varchar(20) NULL,
 [IE] varchar(20) NULL,
-[Gravar em Moviment] decimal(18,4) NULL,
+[Gravar em Moviment] bit NULL DEFAULT 0,
 [ID] int IDENTITY(1,1) NOT NULL,
 [Manual] varchar(100) NULL,
 [Nº Fechamento] int NULL,
@@ -3506,7 +3506,7 @@ CREATE TABLE [Mapa Resumo Local] (
 [Incidencia Desconto ISSQN] decimal(18,4) NULL,
 [CNPJ] varchar(20) NULL,
 [IE] varchar(20) NULL,
-[Gravar em Moviment] decimal(18,4) NULL,
+[Gravar em Moviment] bit NULL DEFAULT 0,
 [ID] int IDENTITY(1,1) NOT NULL,
 [Manual] varchar(100) NULL,
 [Nº Fechamento] int NULL,
@@ -3586,7 +3586,7 @@ CREATE TABLE [Modo Preparo] (
 GO
 CREATE TABLE [Monitor] (
 [Contador Finalização] int NULL,
-[Apagado] decimal(18,4) NULL,
+[Apagado] bit NULL DEFAULT 0,
 [código produto] float NULL,
 [local impressão] varchar(100) NULL,
 [mesa] int NULL,
@@ -3632,13 +3632,13 @@ CREATE TABLE [Motivos Pontos Franquia] (
 [Config Usuario Nome] varchar(100) NULL,
 [Nome Motivo] varchar(255) NULL,
 [Qtde Pontos] decimal(18,4) NULL,
+[Codigo Motivo] int NULL,
 [Codigo] float NULL,
 [Maximo] bit NULL DEFAULT 0,
-[Codigo Motivo] int NULL,
 [Código Motivo] int NULL,
 [Operador] varchar(100) NULL,
 [Quantidade Ponto] decimal(18,4) NULL,
-[c Box Pesquisa] varchar(100) NULL,
+[Pesquisa] varchar(100) NULL,
 [Busca Rapida] decimal(18,4) NULL
 )
 GO
@@ -3646,12 +3646,12 @@ CREATE TABLE [Movimentação] (
 [MESA] int NULL,
 [Nº Cupom Entrega] int NULL,
 [Nº Cupom Entrega central] int NULL,
-[PagamentoAlteradoCentralEntrega] decimal(18,4) NULL,
-[Capturado] decimal(18,4) NULL,
+[PagamentoAlteradoCentralEntrega] bit NULL DEFAULT 0,
+[Capturado] bit NULL DEFAULT 0,
 [Encerrado] bit NULL DEFAULT 0,
 [COO] int NULL,
 [Data Entrega] datetime NULL,
-[Retirada Balcão] decimal(18,4) NULL,
+[Retirada Balcão] bit NULL DEFAULT 0,
 [Horario Previsto] datetime NULL,
 [Entrega Dinheiro] decimal(18,4) NULL,
 [Entrega Cheque] decimal(18,4) NULL,
@@ -3687,7 +3687,7 @@ CREATE TABLE [Movimentação] (
 [Contador Inteiros] int NULL,
 [Contador] int NULL,
 [Inteiros] varchar(100) NULL,
-[1/3] decimal(18,4) NULL,
+[1/3] bit NULL DEFAULT 0,
 [guidVenda] varchar(50) NULL,
 [nomeCliente] varchar(100) NULL,
 [Gerado] decimal(18,4) NULL,
@@ -3695,11 +3695,11 @@ CREATE TABLE [Movimentação] (
 [Data/Hora] datetime NULL,
 [telefone] varchar(20) NULL,
 [Nº NFD] int NULL,
-[Cobrar Consumação] decimal(18,4) NULL,
+[Cobrar Consumação] bit NULL DEFAULT 0,
 [descontoSocioTorcedor] decimal(18,4) NULL,
 [Valor Desconto] decimal(18,4) NULL,
 [Adicional] bit NULL DEFAULT 0,
-[Cobrar Serviço] decimal(18,4) NULL,
+[Cobrar Serviço] bit NULL DEFAULT 0,
 [Mesa Original] varchar(100) NULL,
 [Serie Fiscal] varchar(100) NULL,
 [Data Movimento ECF] datetime NULL,
@@ -3721,7 +3721,7 @@ CREATE TABLE [Movimentação] (
 [Observação] varchar(255) NULL,
 [OfertaFidelidadeWeb] varchar(100) NULL,
 [Informacao] varchar(100) NULL,
-[Abateu Ponto] decimal(18,4) NULL,
+[Abateu Ponto] bit NULL DEFAULT 0,
 [Operador] varchar(100) NULL,
 [Pontos] decimal(18,4) NULL,
 [Horário Saída] decimal(18,4) NULL,
@@ -3781,7 +3781,6 @@ CREATE TABLE [Movimentação] (
 [AdicionalMinimol] decimal(18,4) NULL,
 [eIngresso] varchar(100) NULL,
 [numPedido] varchar(100) NULL,
-[nomeClientePendente] varchar(100) NULL,
 [StatusPedido] int NULL,
 [GuidNfe] varchar(50) NULL,
 [Cod_ProdutoHappyHour] int NULL,
@@ -3800,7 +3799,7 @@ CREATE TABLE [Movimentação Cofre] (
 [Numero Controle] int NULL,
 [GUID] varchar(50) NULL,
 [Nº Loja] int NULL,
-[Deletado] decimal(18,4) NULL,
+[Deletado] bit NULL DEFAULT 0,
 [Campo 1.14] varchar(100) NULL,
 [Campo 1.15] varchar(100) NULL,
 [Campo 1.17] varchar(100) NULL,
@@ -4066,7 +4065,7 @@ CREATE TABLE [OlhoNoImpostoNova] (
 [ImportadosFederal] bit NULL DEFAULT 0,
 [NacionalFederal] varchar(100) NULL,
 [CODIGO] int NULL,
-[EX] decimal(18,4) NULL,
+[EX] bit NULL DEFAULT 0,
 [VigenciaFim] varchar(100) NULL,
 [Estadual] varchar(100) NULL,
 [Municipal] varchar(100) NULL,
@@ -4089,7 +4088,7 @@ CREATE TABLE [Operacao Central de Entrega] (
 [Nº Cupom] int NULL,
 [Pedido Bloqueado] bit NULL DEFAULT 0,
 [Pedido Nao Bloqueado] bit NULL DEFAULT 0,
-[Pedido Expedido] decimal(18,4) NULL
+[Pedido Expedido] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Operadoras] (
@@ -4097,6 +4096,7 @@ CREATE TABLE [Operadoras] (
 )
 GO
 CREATE TABLE [ORCAMENTO] (
+[Orcamento Atual] varchar(100) NULL,
 [codigo Loja] int NULL,
 [DESCONTO] decimal(18,4) NULL,
 [SUBTOTAL] decimal(18,4) NULL,
@@ -4129,7 +4129,6 @@ CREATE TABLE [ORCAMENTO] (
 [QUANTIDADE] decimal(18,4) NULL,
 [SEQ_ITEM_ORCAMENTO] int NULL,
 [lst Produto] decimal(18,4) NULL,
-[Orcamento Atual] varchar(100) NULL,
 [Codigo Produto] float NULL,
 [Item Atual] decimal(18,4) NULL,
 [Valor Desconto] decimal(18,4) NULL,
@@ -4352,7 +4351,7 @@ CREATE TABLE [pedido_item] (
 [STATUS] int NULL,
 [nome produto] varchar(100) NULL,
 [StatusDevolucao] int NULL,
-[BAIXOU_ESTOQUE] decimal(18,4) NULL,
+[BAIXOU_ESTOQUE] bit NULL DEFAULT 0,
 [GuidVenda] varchar(50) NULL,
 [Local Impressão] varchar(100) NULL,
 [Nº Terminal] int NULL,
@@ -4556,7 +4555,7 @@ CREATE TABLE [Pedidos Compras Entregues] (
 [Subgrupo] varchar(100) NULL,
 [Nº Pedido] int NULL,
 [Código Fonrnecedor] int NULL,
-[Deletado] decimal(18,4) NULL,
+[Deletado] bit NULL DEFAULT 0,
 [Fornecedor] varchar(100) NULL,
 [R] varchar(100) NULL,
 [Data Pedido] datetime NULL,
@@ -4571,7 +4570,7 @@ CREATE TABLE [Pedidos Compras Entregues] (
 [Plano de Contas] varchar(100) NULL,
 [Plano de Contas2] varchar(100) NULL,
 [Estoque] decimal(18,4) NULL,
-[Bonificado] decimal(18,4) NULL,
+[Bonificado] bit NULL DEFAULT 0,
 [Nº] varchar(100) NULL,
 [Pedido] varchar(100) NULL,
 [CGC Fornecedor] varchar(100) NULL,
@@ -4615,8 +4614,10 @@ CREATE TABLE [Plano de Contas] (
 )
 GO
 CREATE TABLE [Poduto Marketing] (
+[Codigo] float NULL,
 [Loja] int NULL,
 [Numero Dia] int NULL,
+[Produto] decimal(18,4) NULL,
 [Dias Produto Marketing] int NULL
 )
 GO
@@ -4634,7 +4635,7 @@ CREATE TABLE [Produto] (
 [Nº Cupom] int NULL,
 [Data Caixa] datetime NULL,
 [Loja] int NULL,
-[Composição] decimal(18,4) NULL,
+[Composição] bit NULL DEFAULT 0,
 [Quantidade] decimal(18,4) NULL,
 [Preço] decimal(18,4) NULL,
 [Código Produto] float NULL,
@@ -4661,7 +4662,7 @@ CREATE TABLE [Produto] (
 [Fornecedor] varchar(100) NULL,
 [Setor] varchar(100) NULL,
 [Período] varchar(100) NULL,
-[Cortesia] decimal(18,4) NULL,
+[Cortesia] bit NULL DEFAULT 0,
 [COO] varchar(100) NULL,
 [Nº NFD] varchar(100) NULL,
 [Nº NF] varchar(100) NULL,
@@ -4669,16 +4670,16 @@ CREATE TABLE [Produto] (
 [Produto] varchar(100) NULL,
 [Garçom] decimal(18,4) NULL,
 [Vendedor] varchar(100) NULL,
-[Cobrar Serviço] decimal(18,4) NULL,
+[Cobrar Serviço] bit NULL DEFAULT 0,
 [Nº Caixa] int NULL,
-[1/3] decimal(18,4) NULL,
-[Composto] decimal(18,4) NULL,
+[1/3] bit NULL DEFAULT 0,
+[Composto] bit NULL DEFAULT 0,
 [Operador Venda] varchar(100) NULL,
 [Data Movimento] datetime NULL,
 [GuidNfe] varchar(50) NULL,
 [Hora] decimal(18,4) NULL,
 [CodigoAgenteTuristico] int NULL,
-[Pendura] decimal(18,4) NULL,
+[Pendura] bit NULL DEFAULT 0,
 [ProdutoHappyHour] varchar(100) NULL,
 [R] varchar(100) NULL,
 [NumNFe] varchar(100) NULL,
@@ -4854,7 +4855,7 @@ CREATE TABLE [Produto Cortesia Cliente] (
 [Quantidade] decimal(18,4) NULL,
 [Código Cliente] int NULL,
 [Loja Cliente] decimal(18,4) NULL,
-[Entregue] decimal(18,4) NULL
+[Entregue] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Produto Local] (
@@ -4866,14 +4867,14 @@ CREATE TABLE [Produto Local] (
 [Quantidade] decimal(18,4) NULL,
 [Código Cliente] int NULL,
 [C] varchar(100) NULL,
-[Entrega_Programada] decimal(18,4) NULL,
+[Entrega_Programada] bit NULL DEFAULT 0,
 [GuidNfe] varchar(50) NULL,
 [Nº Cupom] int NULL,
 [GuidVenda] varchar(50) NULL,
 [Nº Caixa] int NULL,
 [Data Caixa] datetime NULL,
 [Loja] int NULL,
-[Composição] decimal(18,4) NULL,
+[Composição] bit NULL DEFAULT 0,
 [Setor] varchar(100) NULL,
 [1/3] varchar(100) NULL,
 [Subgrupo] varchar(100) NULL,
@@ -4881,7 +4882,7 @@ CREATE TABLE [Produto Local] (
 [Fornecedor] varchar(100) NULL,
 [Hora] varchar(20) NULL,
 [Garçom] varchar(100) NULL,
-[Cobrar Serviço] decimal(18,4) NULL,
+[Cobrar Serviço] bit NULL DEFAULT 0,
 [e] varchar(100) NULL,
 [Contador Inteiros] int NULL,
 [Data/Hora Venda] datetime NULL,
@@ -5051,7 +5052,6 @@ CREATE TABLE [ProdutoHappyHour] (
 [Vender Apenas em Promo] varchar(100) NULL,
 [contabilizar_ticket_medio] varchar(100) NULL,
 [linha_wisr] varchar(100) NULL,
-[CodProdutoHappyHour] int NULL,
 [SegundaFeira] varchar(100) NULL,
 [TercaFeira] varchar(100) NULL,
 [QuartaFeira] varchar(100) NULL,
@@ -5059,7 +5059,6 @@ CREATE TABLE [ProdutoHappyHour] (
 [SextaFeira] varchar(100) NULL,
 [Sabado] varchar(100) NULL,
 [Domingo] varchar(100) NULL,
-[DataInicio] datetime NULL,
 [DataTermino] datetime NULL,
 [PrecoDesconto] decimal(18,4) NULL,
 [DescontoEmPercentual] decimal(18,4) NULL,
@@ -5074,7 +5073,7 @@ CREATE TABLE [Promoções] (
 GO
 CREATE TABLE [RecebimentoComandaTef] (
 [GuidVenda] varchar(50) NULL,
-[Processado] decimal(18,4) NULL,
+[Processado] bit NULL DEFAULT 0,
 [Id] int IDENTITY(1,1) NOT NULL,
 [NsuGecf] varchar(100) NULL,
 CONSTRAINT [PK_RecebimentoComandaTef] PRIMARY KEY ([Id])
@@ -5092,7 +5091,7 @@ CREATE TABLE [Recebimentos] (
 [Data Vencimento] datetime NULL,
 [Valor Líquido] decimal(18,4) NULL,
 [Taxa] decimal(18,4) NULL,
-[Compensado] decimal(18,4) NULL,
+[Compensado] bit NULL DEFAULT 0,
 [Cartão] decimal(18,4) NULL,
 [Ticket] decimal(18,4) NULL,
 [Data/Hora Abertura] datetime NULL,
@@ -5155,7 +5154,7 @@ CREATE TABLE [Retorno TEF] (
 GO
 CREATE TABLE [RetornosSAT] (
 [CodigoRetorno] int NULL,
-[Erro] decimal(18,4) NULL
+[Erro] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Sangrias Local] (
@@ -5176,9 +5175,9 @@ CREATE TABLE [Setores] (
 [Data Atualização] datetime NULL,
 [Operador] varchar(100) NULL,
 [Setor] varchar(100) NULL,
-[Config Usuario Nome] varchar(100) NULL,
 [Nome] varchar(100) NULL,
-[c Box Pesquisa] varchar(100) NULL,
+[Config Usuario Nome] varchar(100) NULL,
+[Pesquisa] varchar(100) NULL,
 [Busca Rapida] varchar(100) NULL
 )
 GO
@@ -5220,6 +5219,7 @@ CONSTRAINT [PK_SetoresVenda] PRIMARY KEY ([ID])
 )
 GO
 CREATE TABLE [Status Balcao] (
+[arz Numero] int NULL,
 [arz Terminal] decimal(18,4) NULL
 )
 GO
@@ -5243,8 +5243,8 @@ CREATE TABLE [StatusMesa] (
 )
 GO
 CREATE TABLE [Subgrupos Desconto] (
-[Subgrupo] varchar(100) NULL,
 [Codigo Desconto] decimal(18,4) NULL,
+[Subgrupo] varchar(100) NULL,
 [Código Produto] float NULL,
 [DESCONTO] decimal(18,4) NULL,
 [SEQITEM] int NULL,
@@ -5270,6 +5270,7 @@ CREATE TABLE [Table Live] (
 [Nº Cupom] int NULL,
 [Nº Loja] int NULL,
 [Reenvio] varchar(100) NULL,
+[Numero Cupom] int NULL,
 [Day Caixa] datetime NULL,
 [Numero Caixa] int NULL,
 [Numero Loja] int NULL,
@@ -5309,23 +5310,23 @@ CREATE TABLE [Terminal IP] (
 [IP] varchar(100) NULL,
 [Operador] varchar(100) NULL,
 [Terminal] int NULL,
-[Config Usuario Nome] varchar(100) NULL,
-[Nome] varchar(100) NULL
+[Nome] varchar(100) NULL,
+[Config Usuario Nome] varchar(100) NULL
 )
 GO
 CREATE TABLE [terminal server] (
 [office] varchar(100) NULL,
 [terminal] int NULL,
-[balcão nfd] decimal(18,4) NULL,
-[balcão ecf] decimal(18,4) NULL,
+[balcão nfd] bit NULL DEFAULT 0,
+[balcão ecf] bit NULL DEFAULT 0,
 [mesa nfd] decimal(18,4) NULL,
 [mesa ecf] decimal(18,4) NULL,
-[cartão nfd] decimal(18,4) NULL,
-[cartão ecf] decimal(18,4) NULL,
-[entega nfd] decimal(18,4) NULL,
-[entrega ecf] decimal(18,4) NULL,
-[touch nfd] decimal(18,4) NULL,
-[touch ecf] decimal(18,4) NULL,
+[cartão nfd] bit NULL DEFAULT 0,
+[cartão ecf] bit NULL DEFAULT 0,
+[entega nfd] bit NULL DEFAULT 0,
+[entrega ecf] bit NULL DEFAULT 0,
+[touch nfd] bit NULL DEFAULT 0,
+[touch ecf] bit NULL DEFAULT 0,
 [usuario] varchar(100) NULL
 )
 GO
@@ -5449,7 +5450,7 @@ CREATE TABLE [Totalizador Local] (
 )
 GO
 CREATE TABLE [Transferencia Estoques] (
-[Almoxarifado] decimal(18,4) NULL,
+[Almoxarifado] bit NULL DEFAULT 0,
 [Código Produto] float NULL,
 [Loja] int NULL,
 [Data] datetime NULL,
@@ -5462,14 +5463,14 @@ CREATE TABLE [Transferencia Estoques] (
 [Preço] decimal(18,4) NULL,
 [Quantidade] decimal(18,4) NULL,
 [Valor] decimal(18,4) NULL,
-[Transferência] decimal(18,4) NULL,
+[Transferência] bit NULL DEFAULT 0,
 [Loja Destino] varchar(100) NULL,
 [Transferência Loja] int NULL,
 [Motivo] varchar(255) NULL,
-[Parte Composto] decimal(18,4) NULL,
-[Almoxarifado Composto] decimal(18,4) NULL,
+[Parte Composto] bit NULL DEFAULT 0,
+[Almoxarifado Composto] bit NULL DEFAULT 0,
 [Perdas] varchar(100) NULL,
-[Processamento] decimal(18,4) NULL,
+[Processamento] bit NULL DEFAULT 0,
 [Código] int NULL,
 [Produto] varchar(100) NULL,
 [Estoque] decimal(18,4) NULL,
@@ -5567,9 +5568,9 @@ CREATE TABLE [Visualiza Meio Pagamento] (
 [Valor] decimal(18,4) NULL,
 [Nº Caixa] int NULL,
 [Sangria] decimal(18,4) NULL,
-[Repique] decimal(18,4) NULL,
-[Suprimento] decimal(18,4) NULL,
-[Credito] decimal(18,4) NULL,
+[Repique] bit NULL DEFAULT 0,
+[Suprimento] bit NULL DEFAULT 0,
+[Credito] bit NULL DEFAULT 0,
 [Loja] int NULL,
 [Cartao] decimal(18,4) NULL,
 [Ticket] decimal(18,4) NULL,
@@ -5789,7 +5790,7 @@ SET [TituloSQL] = @TituloSQL
 
 GO
 CREATE PROCEDURE [Abertura_Caixa_Inserir]
-@p1 varchar(255) = NULL,
+@Abertura datetime = NULL,
 @Saldo decimal(18,4) = NULL,
 @Troco decimal(18,4) = NULL,
 @Operador varchar(255) = NULL,
@@ -5805,13 +5806,13 @@ AS
 SELECT * FROM [Abertura Caixa]
 GO
 CREATE PROCEDURE [Adicional_Insert]
-@p1 varchar(255) = NULL,
+@Código_Produto float = NULL,
 @Codigo_Especial int = NULL,
 @Loja int = NULL,
 @Operador varchar(255) = NULL,
 @Atualiza_Data datetime = NULL
 AS
-INSERT INTO [Adicional] ([Codigo Especial], [Loja], [Operador], [Atualiza Data]) VALUES (@Codigo_Especial, @Loja, @Operador, @Atualiza_Data)
+INSERT INTO [Adicional] ([Código Produto], [Codigo Especial], [Loja], [Operador], [Atualiza Data]) VALUES (@Código_Produto, @Codigo_Especial, @Loja, @Operador, @Atualiza_Data)
 GO
 CREATE PROCEDURE [Adicional_Select]
 @Codigo_Composto int = NULL,
@@ -5829,10 +5830,17 @@ AS
 DELETE FROM [Area_Loja] WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Area_Loja_Filtra_Grade]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Area_Loja]
+GO
+CREATE PROCEDURE [Area_Loja_Inserir]
+@NOME_AREA varchar(255) = NULL,
+@Desc varchar(255) = NULL,
+@Operador varchar(255) = NULL
+AS
+INSERT INTO [Area_Loja] ([NOME_AREA], [Operador]) VALUES (@NOME_AREA, @Operador)
 GO
 CREATE PROCEDURE [Area_Loja_Seleciona_Loja]
 AS
@@ -5847,6 +5855,14 @@ CREATE PROCEDURE [Area_Loja_Seleciona_Registro]
 AS
 SELECT * FROM [Area_Loja] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
 GO
+CREATE PROCEDURE [Area_Loja_Update]
+@Codigo int = NULL,
+@NOME_AREA varchar(255) = NULL,
+@Desc varchar(255) = NULL,
+@Operador varchar(255) = NULL
+AS
+UPDATE [Area_Loja] SET [NOME_AREA] = @NOME_AREA, [Operador] = @Operador WHERE [Codigo] = @Codigo
+GO
 CREATE PROCEDURE [Bairros_Carrega_Grade]
 @p1 decimal(18,4) = NULL
 AS
@@ -5858,16 +5874,24 @@ AS
 DELETE FROM [Bairros] WHERE [Código Bairro] = @Código_Bairro
 GO
 CREATE PROCEDURE [Bairros_Filtra_Grade_Numerico]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL
 AS
 SELECT * FROM [Bairros]
 GO
 CREATE PROCEDURE [Bairros_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @Codigo varchar(255) = NULL
 AS
 SELECT * FROM [Bairros]
+GO
+CREATE PROCEDURE [Bairros_Inserir_Registro]
+@Bairro varchar(255) = NULL,
+@NomeLojaAtendente decimal(18,4) = NULL,
+@Operador varchar(255) = NULL,
+@GUID varchar(255) = NULL
+AS
+INSERT INTO [Bairros] ([Bairro], [Operador]) VALUES (@Bairro, @Operador)
 GO
 CREATE PROCEDURE [Bairros_Seleciona_Lojas]
 AS
@@ -5883,8 +5907,17 @@ CREATE PROCEDURE [Bairros_Seleciona_Registro_GUID]
 AS
 SELECT * FROM [Bairros]
 GO
+CREATE PROCEDURE [Bairros_Update_Registro]
+@Bairro varchar(255) = NULL,
+@NomeLojaAtendente decimal(18,4) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
+@Código_Bairro int = NULL
+AS
+UPDATE [Bairros] SET [Bairro] = @Bairro, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Código Bairro] = @Código_Bairro
+GO
 CREATE PROCEDURE [BAIXA_ESTOQUE_COMODATO]
-@p1 varchar(255) = NULL,
+@CodigoPedido varchar(255) = NULL,
 @Código_Loja int = NULL,
 @SeqItemPedido varchar(255) = NULL
 AS
@@ -5924,7 +5957,7 @@ AS
 SELECT * FROM [Balcao Pendente]
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Gerar_Cartao]
-@p1 varchar(255) = NULL,
+@RG varchar(255) = NULL,
 @Cartao decimal(18,4) = NULL,
 @Nome varchar(255) = NULL,
 @Nascimento datetime = NULL,
@@ -5950,7 +5983,7 @@ AS
 SELECT * FROM [Cadastro Portaria]
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Inserir_Cliente]
-@p1 varchar(255) = NULL,
+@Nome varchar(255) = NULL,
 @Operador varchar(255) = NULL,
 @DDD varchar(255) = NULL,
 @Telefone varchar(255) = NULL,
@@ -5965,10 +5998,10 @@ CREATE PROCEDURE [Cadastro_Portaria_Inserir_Cliente]
 @Gid int = NULL,
 @p14 bit = NULL
 AS
-INSERT INTO [Cadastro Portaria] ([Operador], [DDD], [Telefone], [Formata Texto Dados Minusculo], [RG], [Data Nascimento], [Mala Direta], [Homem], [Loja], [Gid]) VALUES (@Operador, @DDD, @Telefone, @Formata_Texto_Dados_Minusculo, @RG, @Data_Nascimento, @Mala_Direta, @Homem, @Loja, @Gid)
+INSERT INTO [Cadastro Portaria] ([Nome], [Operador], [DDD], [Telefone], [Formata Texto Dados Minusculo], [RG], [Data Nascimento], [Mala Direta], [Homem], [Loja], [Gid]) VALUES (@Nome, @Operador, @DDD, @Telefone, @Formata_Texto_Dados_Minusculo, @RG, @Data_Nascimento, @Mala_Direta, @Homem, @Loja, @Gid)
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Cliente]
-@p1 varchar(255) = NULL,
+@Campo_BD varchar(255) = NULL,
 @Texto_Busca varchar(255) = NULL,
 @item_Busca_Loja int = NULL
 AS
@@ -5979,7 +6012,7 @@ AS
 SELECT * FROM [Cadastro Portaria]
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Update_Cliente]
-@p1 varchar(255) = NULL,
+@Nome varchar(255) = NULL,
 @p2 datetime = NULL,
 @Operador varchar(255) = NULL,
 @DDD varchar(255) = NULL,
@@ -5993,7 +6026,7 @@ CREATE PROCEDURE [Cadastro_Portaria_Update_Cliente]
 @Loja int = NULL,
 @Novo bit = NULL
 AS
-UPDATE [Cadastro Portaria] SET [Operador] = @Operador, [DDD] = @DDD, [Telefone] = @Telefone, [Formata Texto Dados Minusculo] = @Formata_Texto_Dados_Minusculo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Novo] = @Novo WHERE [Codigo] = @Codigo AND [Loja] = @Loja
+UPDATE [Cadastro Portaria] SET [Nome] = @Nome, [Operador] = @Operador, [DDD] = @DDD, [Telefone] = @Telefone, [Formata Texto Dados Minusculo] = @Formata_Texto_Dados_Minusculo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Novo] = @Novo WHERE [Codigo] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Verifica_Fidelidade]
 AS
@@ -6012,13 +6045,13 @@ AS
 DELETE FROM [Cadastro Ruas]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Filtra_Grade_Numero]
-@c_Box_Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @Busca_Rapida decimal(18,4) = NULL
 AS
 SELECT * FROM [Cadastro Ruas]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Filtra_Grade_Texto]
-@c_Box_Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @Busca_Rapida decimal(18,4) = NULL
 AS
 SELECT * FROM [Cadastro Ruas]
@@ -6046,8 +6079,8 @@ AS
 SELECT * FROM [Cadastro Ruas] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
 GO
 CREATE PROCEDURE [Caixa_XML_Enviado_Insert]
-@p1 varchar(255) = NULL,
-@Weekly decimal(18,4) = NULL,
+@Envio datetime = NULL,
+@Weekly bit = NULL,
 @Loja int = NULL
 AS
 INSERT INTO [Caixa XML Enviado] ([Weekly], [Loja]) VALUES (@Weekly, @Loja)
@@ -6073,14 +6106,14 @@ AS
 DELETE FROM [Cartões Crédito] WHERE [Código Cartão] = @Código_Cartão AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Credito_Filtra_Grade_Numerico]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Cartões Crédito] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Cartoes_Credito_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
@@ -6099,9 +6132,9 @@ AS
 SELECT * FROM [Cartões Crédito] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Cartoes_Credito_Update_Registro]
-@p1 varchar(255) = NULL,
-@p2 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@nome_cartão varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @NDias decimal(18,4) = NULL,
 @DescontoOperadora decimal(18,4) = NULL,
 @DataBaseada bit = NULL,
@@ -6109,27 +6142,27 @@ CREATE PROCEDURE [Cartoes_Credito_Update_Registro]
 @Loja int = NULL,
 @tipo_cartão varchar(255) = NULL
 AS
-UPDATE [Cartões Crédito] SET [tipo cartão] = @tipo_cartão WHERE [Código Cartão] = @Código_Cartão AND [Loja] = @Loja
+UPDATE [Cartões Crédito] SET [nome cartão] = @nome_cartão, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [tipo cartão] = @tipo_cartão WHERE [Código Cartão] = @Código_Cartão AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Gerados_Seleciona]
 AS
 SELECT * FROM [Cartoes Gerados]
 GO
 CREATE PROCEDURE [Cartoes_Pagos_Deletar]
-@p1 varchar(255) = NULL,
+@Cartão decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Cartões Pagos] WHERE [Loja] = @Loja
+DELETE FROM [Cartões Pagos] WHERE [Cartão] = @Cartão AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Pagos_Inserir]
-@p1 varchar(255) = NULL,
+@Cartão decimal(18,4) = NULL,
 @Caixa decimal(18,4) = NULL,
 @Cupom decimal(18,4) = NULL,
 @NomeCliente varchar(255) = NULL,
 @RG varchar(255) = NULL,
 @DataHora datetime = NULL,
 @Homem2 bit = NULL,
-@Homem decimal(18,4) = NULL,
+@Homem bit = NULL,
 @Valor_Consumação decimal(18,4) = NULL,
 @Data_Caixa datetime = NULL,
 @Loja int = NULL,
@@ -6137,9 +6170,10 @@ CREATE PROCEDURE [Cartoes_Pagos_Inserir]
 @Período varchar(255) = NULL,
 @guidVendaGravar varchar(255) = NULL
 AS
-INSERT INTO [Cartões Pagos] ([Homem], [Valor Consumação], [Data Caixa], [Loja], [Período]) VALUES (@Homem, @Valor_Consumação, @Data_Caixa, @Loja, @Período)
+INSERT INTO [Cartões Pagos] ([Cartão], [Homem], [Valor Consumação], [Data Caixa], [Loja], [Período]) VALUES (@Cartão, @Homem, @Valor_Consumação, @Data_Caixa, @Loja, @Período)
 GO
 CREATE PROCEDURE [CEP_Busca_Index]
+@Contador varchar(255) = NULL
 AS
 SELECT * FROM [cep]
 GO
@@ -6152,16 +6186,39 @@ CREATE PROCEDURE [CFOP_Carrega_Grade]
 AS
 SELECT * FROM [CFOP]
 GO
+CREATE PROCEDURE [CFOP_Deleta_Registro]
+@Código_CFOP varchar(255) = NULL
+AS
+DELETE FROM [CFOP] WHERE [Código CFOP] = @Código_CFOP
+GO
 CREATE PROCEDURE [CFOP_Filtra_Grade]
-@cBoxPesquisa varchar(255) = NULL,
-@SQLChamaProcedure varchar(255) = NULL
+@Pesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [CFOP]
 GO
-CREATE PROCEDURE [CFOP_Seleciona_Registro]
-@Codigo varchar(255) = NULL
+CREATE PROCEDURE [CFOP_Inserir_Registro]
+@Código_CFOP varchar(255) = NULL,
+@Nome_CFOP varchar(255) = NULL,
+@p3 varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@FinalidadeNFe decimal(18,4) = NULL
 AS
-SELECT * FROM [CFOP]
+INSERT INTO [CFOP] ([Código CFOP], [Nome CFOP], [Operador], [FinalidadeNFe]) VALUES (@Código_CFOP, @Nome_CFOP, @Operador, @FinalidadeNFe)
+GO
+CREATE PROCEDURE [CFOP_Seleciona_Registro]
+@Código_CFOP varchar(255) = NULL
+AS
+SELECT * FROM [CFOP] WHERE (@Código_CFOP IS NULL OR [Código CFOP] = @Código_CFOP)
+GO
+CREATE PROCEDURE [CFOP_Update_Registro]
+@Código_CFOP varchar(255) = NULL,
+@Nome_CFOP varchar(255) = NULL,
+@p3 varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@FinalidadeNFe decimal(18,4) = NULL
+AS
+UPDATE [CFOP] SET [Nome CFOP] = @Nome_CFOP, [Operador] = @Operador, [FinalidadeNFe] = @FinalidadeNFe WHERE [Código CFOP] = @Código_CFOP
 GO
 CREATE PROCEDURE [CFOPInterestadual_Carrega_Grade]
 AS
@@ -6173,6 +6230,14 @@ CREATE PROCEDURE [CFOPInterestadual_Filtra_Grade]
 AS
 SELECT * FROM [CFOP]
 GO
+CREATE PROCEDURE [Clientes_Bloqueia_Pendura]
+@Cliente varchar(255) = NULL,
+@p2 bit = NULL,
+@Loja int = NULL,
+@Loja2 decimal(18,4) = NULL
+AS
+UPDATE [Clientes] SET [Cliente] = @Cliente WHERE [Loja] = @Loja
+GO
 CREATE PROCEDURE [Clientes_Carrega_Bairro]
 @p1 decimal(18,4) = NULL
 AS
@@ -6180,7 +6245,7 @@ SELECT * FROM [Clientes]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Grade]
 @LojaPesquisa decimal(18,4) = NULL,
-@ConfigUsuarioCodigo varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @x01ListaLojas varchar(255) = NULL
 AS
 SELECT * FROM [Clientes]
@@ -6196,13 +6261,13 @@ AS
 SELECT * FROM [Clientes]
 GO
 CREATE PROCEDURE [Clientes_Delete_Registro]
-@p1 varchar(255) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL,
-@Deletado decimal(18,4) = NULL,
+@Deletado bit = NULL,
 @DataDel datetime = NULL,
-@OperadorDel varchar(255) = NULL
+@Operador varchar(255) = NULL
 AS
-DELETE FROM [Clientes] WHERE [Loja] = @Loja AND [Deletado] = @Deletado
+DELETE FROM [Clientes] WHERE [Codigo] = @Codigo AND [Loja] = @Loja AND [Deletado] = @Deletado AND [Operador] = @Operador
 GO
 CREATE PROCEDURE [Clientes_Destinatario_Carrega_Grade]
 @criterio_1 varchar(255) = NULL,
@@ -6212,32 +6277,32 @@ AS
 SELECT * FROM [Clientes] WHERE (@Loja_3 IS NULL OR [Loja] = @Loja_3)
 GO
 CREATE PROCEDURE [Clientes_Endereco_Consulta]
-@CodigoLojaCliente decimal(18,4) = NULL,
-@Código_Cliente int = NULL
+@Código_Cliente int = NULL,
+@CodigoCliente decimal(18,4) = NULL
 AS
 SELECT * FROM [Clientes] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente)
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Codigo]
-@SQL_CodigoCliente varchar(255) = NULL,
+@Código_Cliente int = NULL,
 @Cliente varchar(255) = NULL,
 @Loja int = NULL,
 @ConfigLoja decimal(18,4) = NULL,
-@ConfigUsuarioCodigo varchar(255) = NULL
+@Operador varchar(255) = NULL
 AS
 SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Data]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @LojaPesquisa decimal(18,4) = NULL
 AS
 SELECT * FROM [Clientes]
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @LojaPesquisa decimal(18,4) = NULL,
-@ConfigUsuarioCodigo varchar(255) = NULL
+@Operador varchar(255) = NULL
 AS
 SELECT * FROM [Clientes]
 GO
@@ -6255,7 +6320,7 @@ CREATE PROCEDURE [Clientes_Inserir_Registro]
 @Email_11 varchar(255) = NULL,
 @RG_12 varchar(255) = NULL,
 @CPF_13 varchar(255) = NULL,
-@Cartao_Credito_14 decimal(18,4) = NULL,
+@Cartao_Credito_14 varchar(255) = NULL,
 @Nº_Cartao_15 varchar(255) = NULL,
 @Cheque_Sem_Fundo_16 varchar(255) = NULL,
 @Data_Nascimento_17 datetime = NULL,
@@ -6275,7 +6340,7 @@ CREATE PROCEDURE [Clientes_Inserir_Registro]
 @GUID_31 varchar(255) = NULL,
 @Codigo_Externo_32 int = NULL,
 @Observacao_Bloqueia_33 varchar(255) = NULL,
-@Deletado_34 decimal(18,4) = NULL,
+@Deletado_34 bit = NULL,
 @ClienteEspecial_35 varchar(255) = NULL,
 @TextoSugestao_36 varchar(255) = NULL,
 @Codigo_Seguranca_Cartao_37 varchar(255) = NULL,
@@ -6283,8 +6348,8 @@ CREATE PROCEDURE [Clientes_Inserir_Registro]
 @Tipo_Midia_39 int = NULL,
 @Tipo_Moradia_40 int = NULL,
 @Contador_CEP_41 int = NULL,
-@Atualizado_42 decimal(18,4) = NULL,
-@Novo_43 decimal(18,4) = NULL,
+@Atualizado_42 bit = NULL,
+@Novo_43 bit = NULL,
 @CNPJ_Empresa_44 varchar(255) = NULL,
 @Nome_Empresa_45 varchar(255) = NULL,
 @Código_Setor_Empresa_46 int = NULL,
@@ -6307,7 +6372,7 @@ CREATE PROCEDURE [Clientes_Inserir_Registro]
 @TipoPessoa_62 int = NULL,
 @TelefoneCelular_63 varchar(255) = NULL
 AS
-INSERT INTO [Clientes] ([Nome Cliente], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDD], [Telefone], [Fax], [Email], [RG], [CPF], [Cartao Credito], [Nº Cartão], [Cheque Sem Fundo], [Data Nascimento], [Tipo], [Mala Direta], [Observação], [Fidelidade], [Homem], [Não aceitar Pendura], [Taxa Entraga], [www], [Desconto], [Limite], [Loja], [CGC], [Inscricao_Estadual], [GUID], [CodigoExterno], [Observacao Bloqueia], [Deletado], [Cliente Especial], [Texto Sugestão], [Código Segurança Cartão], [Validade Cartão], [Tipo Midia], [Tipo Moradia], [Contador CEP], [Atualizado], [Novo], [CNPJ Empresa], [Nome Empresa], [Código Setor Empresa], [Nome Setor Empresa], [Código Tipo Funcionário], [Nome Tipo Funcionário], [Codigo], [Numero Cracha], [IBGE_Municipio], [IBGE UF], [Numero], [Complemento], [Codigo_Regiao], [Contato_Comercial], [DDD_Celular], [DDD_FAX], [DDD_Comercial], [Telefone_comercial], [Email_Alternativo], [Tipo_Pessoa], [Telefone_Celular]) VALUES (@Nome_Cliente_1, @Operador_2, @Endereco_3, @Bairro_4, @Cidade_5, @Estado_6, @CEP_7, @DDD_8, @Telefone_9, @Fax_10, @Email_11, @RG_12, @CPF_13, @Cartao_Credito_14, @Nº_Cartao_15, @Cheque_Sem_Fundo_16, @Data_Nascimento_17, @Tipo_18, @Mala_Direta_19, @Observacao_20, @Fidelidade_21, @Homem_22, @Nao_Aceitar_Pendura_23, @Taxa_Entraga_24, @www_25, @Desconto_26, @Limite_27, @Loja_28, @CGC_29, @Inscricao_Estadual_30, @GUID_31, @Codigo_Externo_32, @Observacao_Bloqueia_33, @Deletado_34, @ClienteEspecial_35, @TextoSugestao_36, @Codigo_Seguranca_Cartao_37, @Validade_Cartao_38, @Tipo_Midia_39, @Tipo_Moradia_40, @Contador_CEP_41, @Atualizado_42, @Novo_43, @CNPJ_Empresa_44, @Nome_Empresa_45, @Código_Setor_Empresa_46, @Nome_Setor_Empresa_47, @Código_Tipo_Funcionário_48, @Nome_Tipo_Funcionário_49, @Codigo_0, @Numero_Cracha_50, @IBGE_Municipio_51, @IBGE_UF_52, @Numero_53, @Complemento_54, @CodigoRegiao_55, @ContatoComercial_56, @DDDCelular_57, @DDDFax_58, @DDDComercial_59, @TelefoneComercial_60, @Emailalternativo_61, @TipoPessoa_62, @TelefoneCelular_63)
+INSERT INTO [Clientes] ([Nome Cliente], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDD], [Telefone], [Fax], [Email], [RG], [CPF], [Cartão de Crédito], [Nº Cartão], [Cheque Sem Fundo], [Data Nascimento], [Tipo], [Mala Direta], [Observação], [Fidelidade], [Homem], [Não aceitar Pendura], [Taxa Entraga], [www], [Desconto], [Limite], [Loja], [CGC], [Inscricao_Estadual], [GUID], [CodigoExterno], [Observacao Bloqueia], [Deletado], [Cliente Especial], [Texto Sugestão], [Código Segurança Cartão], [Validade Cartão], [Tipo Midia], [Tipo Moradia], [Contador CEP], [Atualizado], [Novo], [CNPJ Empresa], [Nome Empresa], [Código Setor Empresa], [Nome Setor Empresa], [Código Tipo Funcionário], [Nome Tipo Funcionário], [Codigo], [Numero Cracha], [IBGE_Municipio], [IBGE UF], [Numero], [Complemento], [Codigo_Regiao], [Contato_Comercial], [DDD_Celular], [DDD_FAX], [DDD_Comercial], [Telefone_comercial], [Email_Alternativo], [Tipo_Pessoa], [Telefone_Celular]) VALUES (@Nome_Cliente_1, @Operador_2, @Endereco_3, @Bairro_4, @Cidade_5, @Estado_6, @CEP_7, @DDD_8, @Telefone_9, @Fax_10, @Email_11, @RG_12, @CPF_13, @Cartao_Credito_14, @Nº_Cartao_15, @Cheque_Sem_Fundo_16, @Data_Nascimento_17, @Tipo_18, @Mala_Direta_19, @Observacao_20, @Fidelidade_21, @Homem_22, @Nao_Aceitar_Pendura_23, @Taxa_Entraga_24, @www_25, @Desconto_26, @Limite_27, @Loja_28, @CGC_29, @Inscricao_Estadual_30, @GUID_31, @Codigo_Externo_32, @Observacao_Bloqueia_33, @Deletado_34, @ClienteEspecial_35, @TextoSugestao_36, @Codigo_Seguranca_Cartao_37, @Validade_Cartao_38, @Tipo_Midia_39, @Tipo_Moradia_40, @Contador_CEP_41, @Atualizado_42, @Novo_43, @CNPJ_Empresa_44, @Nome_Empresa_45, @Código_Setor_Empresa_46, @Nome_Setor_Empresa_47, @Código_Tipo_Funcionário_48, @Nome_Tipo_Funcionário_49, @Codigo_0, @Numero_Cracha_50, @IBGE_Municipio_51, @IBGE_UF_52, @Numero_53, @Complemento_54, @CodigoRegiao_55, @ContatoComercial_56, @DDDCelular_57, @DDDFax_58, @DDDComercial_59, @TelefoneComercial_60, @Emailalternativo_61, @TipoPessoa_62, @TelefoneCelular_63)
 GO
 CREATE PROCEDURE [Clientes_Inserir_Registro_Ferramentas]
 @drSQL2Col varchar(255) = NULL,
@@ -6371,12 +6436,12 @@ CREATE PROCEDURE [Clientes_Inserir_Registro_Ferramentas]
 @C_Texto22 varchar(255) = NULL,
 @p60 bit = NULL,
 @drSQL2Col20 varchar(255) = NULL,
-@p62 datetime = NULL
+@Data_Atualização datetime = NULL
 AS
-INSERT INTO [Clientes] ([Loja]) VALUES (@Loja)
+INSERT INTO [Clientes] ([Loja], [Data Atualização]) VALUES (@Loja, @Data_Atualização)
 GO
 CREATE PROCEDURE [Clientes_Liquida_Ponto]
-@p1 varchar(255) = NULL,
+@Cliente varchar(255) = NULL,
 @LjCliente decimal(18,4) = NULL,
 @VariavelInputPadrao decimal(18,4) = NULL
 AS
@@ -6395,21 +6460,21 @@ AS
 SELECT * FROM [Clientes] WHERE (@CodigoLoja IS NULL OR [Código Loja] = @CodigoLoja)
 GO
 CREATE PROCEDURE [Clientes_Seleciona_Registro]
-@p1 varchar(255) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Clientes] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Clientes_Seleciona_Registro_GUID]
-@p1 varchar(255) = NULL,
+@Gid varchar(255) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Clientes_Update_Registro]
-@p1 varchar(255) = NULL,
-@p2 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Nome_Cliente varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @Endereço varchar(255) = NULL,
 @Bairro varchar(255) = NULL,
 @Cidade varchar(255) = NULL,
@@ -6421,7 +6486,7 @@ CREATE PROCEDURE [Clientes_Update_Registro]
 @Email varchar(255) = NULL,
 @RG varchar(255) = NULL,
 @CPF varchar(255) = NULL,
-@Cartao_Credito decimal(18,4) = NULL,
+@Cartão_de_Crédito varchar(255) = NULL,
 @NumeroCartaoCredito varchar(255) = NULL,
 @Cheque_Sem_Fundo varchar(255) = NULL,
 @Data_Nascimento datetime = NULL,
@@ -6461,7 +6526,7 @@ CREATE PROCEDURE [Clientes_Update_Registro]
 @Numerico varchar(255) = NULL,
 @Complemento varchar(255) = NULL
 AS
-UPDATE [Clientes] SET [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [RG] = @RG, [CPF] = @CPF, [Cartao Credito] = @Cartao_Credito, [Cheque Sem Fundo] = @Cheque_Sem_Fundo, [Data Nascimento] = @Data_Nascimento, [TipoCliente] = @TipoCliente, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [Fidelidade] = @Fidelidade, [Homem] = @Homem, [Não aceitar Pendura] = @Não_aceitar_Pendura, [Taxa Entrega] = @Taxa_Entrega, [www] = @www, [Desconto] = @Desconto, [CNPJ] = @CNPJ, [Observação Bloqueio] = @Observação_Bloqueio, [Cliente Especial] = @Cliente_Especial, [Validade Cartão] = @Validade_Cartão, [Tipo Midia] = @Tipo_Midia, [Tipo Moradia] = @Tipo_Moradia, [CNPJ Empresa] = @CNPJ_Empresa, [Nome Empresa] = @Nome_Empresa, [Nome Setor Empresa] = @Nome_Setor_Empresa, [Nome Tipo Funcionário] = @Nome_Tipo_Funcionário, [Complemento] = @Complemento WHERE [CodigoExterno] = @CodigoExterno AND [Código Cliente] = @Código_Cliente AND [Loja] = @Loja AND [Código Segurança Cartão] = @Código_Segurança_Cartão AND [Contador CEP] = @Contador_CEP AND [Código Setor Empresa] = @Código_Setor_Empresa AND [Código Tipo Funcionário] = @Código_Tipo_Funcionário AND [Numero Cracha] = @Numero_Cracha
+UPDATE [Clientes] SET [Nome Cliente] = @Nome_Cliente, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [RG] = @RG, [CPF] = @CPF, [Cartão de Crédito] = @Cartão_de_Crédito, [Cheque Sem Fundo] = @Cheque_Sem_Fundo, [Data Nascimento] = @Data_Nascimento, [TipoCliente] = @TipoCliente, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [Fidelidade] = @Fidelidade, [Homem] = @Homem, [Não aceitar Pendura] = @Não_aceitar_Pendura, [Taxa Entrega] = @Taxa_Entrega, [www] = @www, [Desconto] = @Desconto, [CNPJ] = @CNPJ, [Observação Bloqueio] = @Observação_Bloqueio, [Cliente Especial] = @Cliente_Especial, [Validade Cartão] = @Validade_Cartão, [Tipo Midia] = @Tipo_Midia, [Tipo Moradia] = @Tipo_Moradia, [CNPJ Empresa] = @CNPJ_Empresa, [Nome Empresa] = @Nome_Empresa, [Nome Setor Empresa] = @Nome_Setor_Empresa, [Nome Tipo Funcionário] = @Nome_Tipo_Funcionário, [Complemento] = @Complemento WHERE [CodigoExterno] = @CodigoExterno AND [Código Cliente] = @Código_Cliente AND [Loja] = @Loja AND [Código Segurança Cartão] = @Código_Segurança_Cartão AND [Contador CEP] = @Contador_CEP AND [Código Setor Empresa] = @Código_Setor_Empresa AND [Código Tipo Funcionário] = @Código_Tipo_Funcionário AND [Numero Cracha] = @Numero_Cracha
 GO
 CREATE PROCEDURE [Clientes_Update_Registro_PedidoOnline]
 @Codigo_Cliente int = NULL,
@@ -6491,20 +6556,20 @@ AS
 DELETE FROM [Movimentação Cofre] WHERE [Numero Controle] = @Numero_Controle AND [Código Loja] = @Código_Loja
 GO
 CREATE PROCEDURE [Cofre_Movimento_Insert]
-@p1 varchar(255) = NULL,
+@CaixaData datetime = NULL,
 @OperaçãoData datetime = NULL,
 @Operador varchar(255) = NULL,
-@Campo_1_2 decimal(18,4) = NULL,
+@Campo_1_14 varchar(255) = NULL,
 @Campo_1_4 decimal(18,4) = NULL,
 @Campo_1_5 decimal(18,4) = NULL,
-@Campo_1_14 decimal(18,4) = NULL,
+@Campo_1_142 decimal(18,4) = NULL,
 @Campo_1_15 decimal(18,4) = NULL,
 @Campo_1_17 decimal(18,4) = NULL,
 @Campo_1_18 decimal(18,4) = NULL,
-@Campo_2_4 decimal(18,4) = NULL,
+@Campo_1_2 varchar(255) = NULL,
 @Campo_2_6 decimal(18,4) = NULL,
-@Campo_3_2 decimal(18,4) = NULL,
-@Campo_3_3 decimal(18,4) = NULL,
+@Campo_3_3 varchar(255) = NULL,
+@Campo_3_32 decimal(18,4) = NULL,
 @Campo_3_4 decimal(18,4) = NULL,
 @Campo_3_5 decimal(18,4) = NULL,
 @Campo_3_6 decimal(18,4) = NULL,
@@ -6513,10 +6578,10 @@ CREATE PROCEDURE [Cofre_Movimento_Insert]
 @Campo_3_9 decimal(18,4) = NULL,
 @Campo_3_10 decimal(18,4) = NULL,
 @Campo_3_11 decimal(18,4) = NULL,
-@Campo_4_1 decimal(18,4) = NULL,
+@Campo_4_4 varchar(255) = NULL,
 @Campo_4_2 decimal(18,4) = NULL,
 @Campo_4_3 decimal(18,4) = NULL,
-@Campo_4_4 decimal(18,4) = NULL,
+@Campo_4_42 decimal(18,4) = NULL,
 @Campo_4_5 decimal(18,4) = NULL,
 @Campo_4_6 decimal(18,4) = NULL,
 @arzHistorico varchar(255) = NULL,
@@ -6525,7 +6590,7 @@ CREATE PROCEDURE [Cofre_Movimento_Insert]
 @GUID varchar(255) = NULL,
 @arzDeletado bit = NULL
 AS
-INSERT INTO [Movimentação Cofre] ([Finalizado], [Código Loja], [GUID]) VALUES (@Finalizado, @Código_Loja, @GUID)
+INSERT INTO [Movimentação Cofre] ([Campo 1.14], [Campo 1.2], [Campo 3.3], [Campo 4.4], [Finalizado], [Código Loja], [GUID]) VALUES (@Campo_1_14, @Campo_1_2, @Campo_3_3, @Campo_4_4, @Finalizado, @Código_Loja, @GUID)
 GO
 CREATE PROCEDURE [Cofre_Movimento_Select]
 @Data datetime = NULL,
@@ -6535,20 +6600,20 @@ AS
 SELECT * FROM [Movimentação Cofre]
 GO
 CREATE PROCEDURE [Cofre_Movimento_Update]
-@p1 varchar(255) = NULL,
+@CaixaData datetime = NULL,
 @OperaçãoData datetime = NULL,
 @Operador varchar(255) = NULL,
-@Campo_1_2 decimal(18,4) = NULL,
+@Campo_1_14 varchar(255) = NULL,
 @Campo_1_4 decimal(18,4) = NULL,
 @Campo_1_5 decimal(18,4) = NULL,
-@Campo_1_14 decimal(18,4) = NULL,
+@Campo_1_142 decimal(18,4) = NULL,
 @Campo_1_15 decimal(18,4) = NULL,
 @Campo_1_17 decimal(18,4) = NULL,
 @Campo_1_18 decimal(18,4) = NULL,
-@Campo_2_4 decimal(18,4) = NULL,
+@Campo_1_2 varchar(255) = NULL,
 @Campo_2_6 decimal(18,4) = NULL,
-@Campo_3_2 decimal(18,4) = NULL,
-@Campo_3_3 decimal(18,4) = NULL,
+@Campo_3_3 varchar(255) = NULL,
+@Campo_3_32 decimal(18,4) = NULL,
 @Campo_3_4 decimal(18,4) = NULL,
 @Campo_3_5 decimal(18,4) = NULL,
 @Campo_3_6 decimal(18,4) = NULL,
@@ -6557,10 +6622,10 @@ CREATE PROCEDURE [Cofre_Movimento_Update]
 @Campo_3_9 decimal(18,4) = NULL,
 @Campo_3_10 decimal(18,4) = NULL,
 @Campo_3_11 decimal(18,4) = NULL,
-@Campo_4_1 decimal(18,4) = NULL,
+@Campo_4_4 varchar(255) = NULL,
 @Campo_4_2 decimal(18,4) = NULL,
 @Campo_4_3 decimal(18,4) = NULL,
-@Campo_4_4 decimal(18,4) = NULL,
+@Campo_4_42 decimal(18,4) = NULL,
 @Campo_4_5 decimal(18,4) = NULL,
 @Campo_4_6 decimal(18,4) = NULL,
 @arzHistorico varchar(255) = NULL,
@@ -6568,10 +6633,10 @@ CREATE PROCEDURE [Cofre_Movimento_Update]
 @Código_Loja int = NULL,
 @Numero_Controle int = NULL
 AS
-UPDATE [Movimentação Cofre] SET [Finalizado] = @Finalizado WHERE [Código Loja] = @Código_Loja AND [Numero Controle] = @Numero_Controle
+UPDATE [Movimentação Cofre] SET [Campo 1.14] = @Campo_1_14, [Campo 1.2] = @Campo_1_2, [Campo 3.3] = @Campo_3_3, [Campo 4.4] = @Campo_4_4, [Finalizado] = @Finalizado WHERE [Código Loja] = @Código_Loja AND [Numero Controle] = @Numero_Controle
 GO
 CREATE PROCEDURE [Coletores_Insert]
-@p1 varchar(255) = NULL,
+@Crt decimal(18,4) = NULL,
 @txt decimal(18,4) = NULL,
 @ToLongTimeString varchar(255) = NULL,
 @Coletor varchar(255) = NULL,
@@ -6599,7 +6664,7 @@ AS
 SELECT * FROM [Combo]
 GO
 CREATE PROCEDURE [ComboProduto_Carrega_Grade_ProdutosSubGrupo]
-@p1 varchar(255) = NULL,
+@CodigoComboEdicao decimal(18,4) = NULL,
 @codigoSubGrupo int = NULL,
 @Código_Loja int = NULL
 AS
@@ -6611,11 +6676,11 @@ AS
 SELECT * FROM [Combo]
 GO
 CREATE PROCEDURE [ComboProduto_Copiar_Combo_Lojas]
-@p1 varchar(255) = NULL,
+@codigo float = NULL,
 @Código_Loja int = NULL,
 @dsLojas varchar(255) = NULL
 AS
-SELECT * FROM [Combo] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT * FROM [Combo] WHERE (@codigo IS NULL OR [codigo] = @codigo) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [ComboProduto_Delete_Registro]
 @codigo float = NULL,
@@ -6641,15 +6706,15 @@ AS
 SELECT * FROM [Combo]
 GO
 CREATE PROCEDURE [ComboProduto_Inserir_Registro]
-@p1 varchar(255) = NULL,
+@Código_Loja int = NULL,
 @Descricao varchar(255) = NULL,
 @ValorDesconto decimal(18,4) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL
+@Operador varchar(255) = NULL
 AS
-INSERT INTO [Combo] ([Descricao], [ValorDesconto]) VALUES (@Descricao, @ValorDesconto)
+INSERT INTO [Combo] ([Código Loja], [Descricao], [ValorDesconto], [Operador]) VALUES (@Código_Loja, @Descricao, @ValorDesconto, @Operador)
 GO
 CREATE PROCEDURE [ComboProduto_Inserir_Subgrupo]
-@p1 varchar(255) = NULL,
+@CodigoComboEdicao decimal(18,4) = NULL,
 @codigoSubGrupo int = NULL,
 @Código_Loja int = NULL,
 @QuantidadeItens decimal(18,4) = NULL
@@ -6657,7 +6722,7 @@ AS
 INSERT INTO [Combo] ([codigoSubGrupo], [Código Loja], [QuantidadeItens]) VALUES (@codigoSubGrupo, @Código_Loja, @QuantidadeItens)
 GO
 CREATE PROCEDURE [ComboProduto_Inserir_Subgrupo_produto]
-@p1 varchar(255) = NULL,
+@CodigoComboEdicao decimal(18,4) = NULL,
 @codigoSubGrupo int = NULL
 AS
 INSERT INTO [Combo] ([codigoSubGrupo]) VALUES (@codigoSubGrupo)
@@ -6674,28 +6739,28 @@ AS
 SELECT * FROM [Combo] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [ComboProduto_Update_Registro]
-@p1 varchar(255) = NULL,
+@CodigoComboEdicao decimal(18,4) = NULL,
 @Código_Loja int = NULL,
 @Descricao varchar(255) = NULL,
 @ValorDesconto decimal(18,4) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL
+@Operador varchar(255) = NULL
 AS
-UPDATE [Combo] SET [Descricao] = @Descricao, [ValorDesconto] = @ValorDesconto WHERE [Código Loja] = @Código_Loja
+UPDATE [Combo] SET [Descricao] = @Descricao, [ValorDesconto] = @ValorDesconto, [Operador] = @Operador WHERE [Código Loja] = @Código_Loja
 GO
 CREATE PROCEDURE [ComissoesLocal_Insert]
-@p1 varchar(255) = NULL,
+@ConfigAgenteCodigo varchar(255) = NULL,
 @DayHour datetime = NULL,
 @Nº_Cupom int = NULL,
 @Valor decimal(18,4) = NULL,
 @ConfigAgenteNome varchar(255) = NULL,
 @Operador varchar(255) = NULL,
 @ConfigPeriodo decimal(18,4) = NULL,
-@Repique decimal(18,4) = NULL,
+@Repique bit = NULL,
 @ConfigLoja decimal(18,4) = NULL,
 @IsEntrega bit = NULL,
 @IsRetirada bit = NULL,
 @CaixaNumero decimal(18,4) = NULL,
-@ConfigDataCaixa datetime = NULL,
+@Data_Caixa datetime = NULL,
 @p14 bit = NULL,
 @Valor2 decimal(18,4) = NULL,
 @p16 bit = NULL,
@@ -6715,7 +6780,7 @@ CREATE PROCEDURE [ComissoesLocal_Insert]
 @p30 bit = NULL,
 @p31 bit = NULL
 AS
-INSERT INTO [Comissões Local] ([Nº Cupom], [Valor], [Repique]) VALUES (@Nº_Cupom, @Valor, @Repique)
+INSERT INTO [Comissões Local] ([Nº Cupom], [Valor], [Repique], [Data Caixa]) VALUES (@Nº_Cupom, @Valor, @Repique, @Data_Caixa)
 GO
 CREATE PROCEDURE [ComissoesSelecionaListaAtendentesPercentual]
 @p1 varchar(255) = NULL
@@ -6739,18 +6804,18 @@ AS
 SELECT * FROM [Composições] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto)
 GO
 CREATE PROCEDURE [Composicoes_Insert]
-@p1 varchar(255) = NULL,
 @STR varchar(255) = NULL,
 @STR2 varchar(255) = NULL,
 @STR3 varchar(255) = NULL,
 @STR4 varchar(255) = NULL,
 @STR5 varchar(255) = NULL,
+@STR6 varchar(255) = NULL,
 @Exibir_Venda bit = NULL
 AS
 INSERT INTO [Composições] ([Exibir Venda]) VALUES (@Exibir_Venda)
 GO
 CREATE PROCEDURE [Conciliacao_Inserir_Recebimentos]
-@p1 varchar(255) = NULL,
+@Loja int = NULL,
 @Nº_Caixa int = NULL,
 @Caixa decimal(18,4) = NULL,
 @Nº_Fechamento int = NULL,
@@ -6776,18 +6841,30 @@ CREATE PROCEDURE [Conciliacao_Inserir_Recebimentos]
 @Controle int = NULL,
 @NumeroDocumentoDebitoAutomatico decimal(18,4) = NULL
 AS
-INSERT INTO [Conciliação de Caixa] ([Nº Caixa], [Nº Fechamento], [Tipo Pagamento], [Período]) VALUES (@Nº_Caixa, @Nº_Fechamento, @Tipo_Pagamento, @Período)
+INSERT INTO [Conciliação de Caixa] ([Loja], [Nº Caixa], [Nº Fechamento], [Tipo Pagamento], [Período]) VALUES (@Loja, @Nº_Caixa, @Nº_Fechamento, @Tipo_Pagamento, @Período)
 GO
 CREATE PROCEDURE [Conciliacao_Pendentes_Carrega_Grade]
 AS
 SELECT * FROM [Conciliação de Caixa]
 GO
 CREATE PROCEDURE [Conciliacao_Seleciona_Data_Vcto]
-@p1 varchar(255) = NULL,
+@Tipo_Pagamento varchar(255) = NULL,
 @Cartao bit = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Conciliação de Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Conciliacao_Update]
+@Valor_Apurado decimal(18,4) = NULL,
+@CodigoConta decimal(18,4) = NULL,
+@DataVcto datetime = NULL,
+@Operador varchar(255) = NULL,
+@Controle int = NULL,
+@Credor varchar(255) = NULL,
+@Plano1 varchar(255) = NULL,
+@Plano2 varchar(255) = NULL
+AS
+UPDATE [Conciliação de Caixa] SET [Valor Apurado] = @Valor_Apurado WHERE [Controle] = @Controle
 GO
 CREATE PROCEDURE [CONFIG_PEDIDO_VENDA_Select]
 AS
@@ -6795,37 +6872,37 @@ SELECT * FROM [CONFIG_PEDIDO_VENDA]
 GO
 CREATE PROCEDURE [Configuracao_Caixa_Update]
 @p1 varchar(255) = NULL,
-@Caixa_Manter_Vendas_Local varchar(255) = NULL,
-@Caixa_Baixar_Estoque_Local varchar(255) = NULL,
-@Caixa_FTP varchar(255) = NULL,
-@Caixa_Arquivo varchar(255) = NULL,
+@Manter_Vendas_Local varchar(255) = NULL,
+@Baixar_Estoque_Local varchar(255) = NULL,
+@FTP varchar(255) = NULL,
+@Arquivo text = NULL,
 @Caixa_Imprimir_Conciliacao varchar(255) = NULL,
 @Caixa_Imprimir_Zera_Caixa varchar(255) = NULL,
-@Caixa_Nao_Visualizar_Fechamento varchar(255) = NULL,
+@Não_Visualizar_Fechamento varchar(255) = NULL,
 @Caixa_Imprimir_Fechamento_Reduzido varchar(255) = NULL,
-@Caixa_Atualizar_Preco_Compra_Central varchar(255) = NULL,
+@Atualizar_Preço_de_Compra_na_Importação decimal(18,4) = NULL,
 @Caixa_Controle_Envio_Fechamento_Franquia varchar(255) = NULL,
 @Caixa_N_Fechamentos_Pendentes_Permitidos varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Sangria varchar(255) = NULL,
+@Imprimir_Detalhes_de_Assinadas varchar(255) = NULL,
 @Caixa_Imprimir_Detalhes_Assinada varchar(255) = NULL,
 @Caixa_Imprimir_Detalhes_Cortesia varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Contas_Canceladas varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Produtos_Cancelados varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Produtos_Vendidos varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Creditos varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Cupons_Recebidos varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Contas_Reimpressas varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Ticket_Medio varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Venda_Hora datetime = NULL,
-@Caixa_Copia_2_FTP varchar(255) = NULL,
-@Caixa_Copia_3_FTP varchar(255) = NULL,
-@Caixa_Subdiretorio_FTP varchar(255) = NULL,
-@Caixa_Copia_Subdiretorio_2_FTP varchar(255) = NULL,
-@Caixa_Copia_Subdiretorio_3_FTP varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Produtos_Vendidos_Codigo varchar(255) = NULL,
+@Imprimir_Detalhes_de_Contas_Canceladas varchar(255) = NULL,
+@Imprimir_Detalhes_de_Produtos_Cancelados varchar(255) = NULL,
+@Imprimir_Detalhes_de_Produtos_Vendidos varchar(255) = NULL,
+@Imprimir_Detalhes_de_Créditos varchar(255) = NULL,
+@Imprimir_Detalhes_de_Cupons_Recebidos varchar(255) = NULL,
+@Imprimir_Detalhes_de_Contas_Reimpressas varchar(255) = NULL,
+@Imprimir_Detalhes_de_Ticket_Medio varchar(255) = NULL,
+@Imprimir_Detalhes_de_Venda_Hora varchar(255) = NULL,
+@Copia_2_FTP varchar(255) = NULL,
+@Copia_3_FTP varchar(255) = NULL,
+@Subdiretorio_FTP varchar(255) = NULL,
+@Copia_Subdiretorio_2_FTP varchar(255) = NULL,
+@Copia_Subdiretorio_3_FTP varchar(255) = NULL,
+@Imprimir_Detalhes_de_Produtos_Vendidos_Código int = NULL,
 @Caixa_Imprimir_Detalhes_Venda_Fornecedor varchar(255) = NULL,
 @Caixa_Imprimir_Detalhes_Venda_Setor varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Comissoes varchar(255) = NULL,
+@Imprimir_Detalhes_de_Comissoes varchar(255) = NULL,
 @Caixa_Zera_Cupom varchar(255) = NULL,
 @ReclassProd varchar(255) = NULL,
 @Caixa_N_Fechamentos_Pendentes_Permitidos2 varchar(255) = NULL,
@@ -6838,103 +6915,114 @@ CREATE PROCEDURE [Configuracao_Caixa_Update]
 @p42 decimal(18,4) = NULL,
 @GerarArquivoFechamentoMDB bit = NULL
 AS
-UPDATE [Configurações Fechamento Caixa] SET [GerarArquivoFechamentoMDB] = @GerarArquivoFechamentoMDB
+UPDATE [Configurações Fechamento Caixa] SET [Manter Vendas Local] = @Manter_Vendas_Local, [Baixar Estoque Local] = @Baixar_Estoque_Local, [FTP] = @FTP, [Arquivo] = @Arquivo, [Não Visualizar Fechamento] = @Não_Visualizar_Fechamento, [Atualizar Preço de Compra na Importação] = @Atualizar_Preço_de_Compra_na_Importação, [Imprimir Detalhes de Assinadas] = @Imprimir_Detalhes_de_Assinadas, [Imprimir Detalhes de Contas Canceladas] = @Imprimir_Detalhes_de_Contas_Canceladas, [Imprimir Detalhes de Produtos Cancelados] = @Imprimir_Detalhes_de_Produtos_Cancelados, [Imprimir Detalhes de Produtos Vendidos] = @Imprimir_Detalhes_de_Produtos_Vendidos, [Imprimir Detalhes de Créditos] = @Imprimir_Detalhes_de_Créditos, [Imprimir Detalhes de Cupons Recebidos] = @Imprimir_Detalhes_de_Cupons_Recebidos, [Imprimir Detalhes de Contas Reimpressas] = @Imprimir_Detalhes_de_Contas_Reimpressas, [Imprimir Detalhes de Ticket Medio] = @Imprimir_Detalhes_de_Ticket_Medio, [Imprimir Detalhes de Venda Hora] = @Imprimir_Detalhes_de_Venda_Hora, [Copia 2 FTP] = @Copia_2_FTP, [Copia 3 FTP] = @Copia_3_FTP, [Subdiretorio FTP] = @Subdiretorio_FTP, [Copia Subdiretorio 2 FTP] = @Copia_Subdiretorio_2_FTP, [Copia Subdiretorio 3 FTP] = @Copia_Subdiretorio_3_FTP, [Imprimir Detalhes de Produtos Vendidos Código] = @Imprimir_Detalhes_de_Produtos_Vendidos_Código, [Imprimir Detalhes de Comissoes] = @Imprimir_Detalhes_de_Comissoes, [GerarArquivoFechamentoMDB] = @GerarArquivoFechamentoMDB
 GO
 CREATE PROCEDURE [Configuracao_Cartao_Update]
-@p1 varchar(255) = NULL,
-@Cartao_Consumacao_Homem varchar(255) = NULL,
-@Cartao_Consumacao_Mulher varchar(255) = NULL,
+@Cobrar_Consumação bit = NULL,
+@Valor_Consumação_Homem decimal(18,4) = NULL,
+@Valor_Consumação_Mulher decimal(18,4) = NULL,
 @Cartao_Limite varchar(255) = NULL,
-@Cartao_Valor_Limite varchar(255) = NULL,
+@Valor_Limite_Homem decimal(18,4) = NULL,
 @p6 decimal(18,4) = NULL,
-@Cartao_Cadastro_Portaria varchar(255) = NULL,
-@Cartao_Necessario_Gerar_Cartoes varchar(255) = NULL,
-@Cartao_Ingresso_Obrigatorio_Portaria varchar(255) = NULL,
-@Cartao_Gerar_Cartoes_Automatico varchar(255) = NULL,
-@Cartao_Validar_Cartao_Micro_Terminal varchar(255) = NULL,
-@Cartao_Nomes_Recebimento varchar(255) = NULL,
-@Cartao_Bloquear_Apos_Venda varchar(255) = NULL,
-@Cartao_Cadastrar_Clientes_Mala_Direta varchar(255) = NULL,
-@Cartao_NaoCobrar_Servico_Abaixo_DaConsumacao varchar(255) = NULL,
-@Cartao_NaoExibir_Total varchar(255) = NULL,
-@Cartao_Entrar_NoMapa_Sem_Perguntar varchar(255) = NULL,
-@Cartao_Entregar_NaMesa varchar(255) = NULL,
-@Cartao_Happy_Hour_Inicio varchar(255) = NULL,
-@Cartao_Happy_Hour_Fim varchar(255) = NULL,
+@Cadastro_de_Portaria int = NULL,
+@Necessário_Gerar_Cartões varchar(255) = NULL,
+@Ingresso_Obrigatório_Portaria int = NULL,
+@Gerar_Cartão_Automático varchar(255) = NULL,
+@Liberar_Micro_Terminal varchar(255) = NULL,
+@Exibir_Nomes_Recebimento varchar(255) = NULL,
+@Bloquear_Cartão_Após_Venda varchar(255) = NULL,
+@Cadastrar_Mala_Direta varchar(255) = NULL,
+@Não_Cobrar_Serviço_Abaixo_Consumação varchar(255) = NULL,
+@Não_Exibir_Total_Cartão bit = NULL,
+@Entrar_Mapa_Sem_Perguntar varchar(255) = NULL,
+@Entregar_na_Mesa int = NULL,
+@Happy_Hour_Inicio varchar(255) = NULL,
+@Happy_Hour_Fim varchar(255) = NULL,
 @Cartao_Numeracao_Inicial varchar(255) = NULL,
 @Cartao_Numeracao_Final varchar(255) = NULL,
-@Cartao_Consumacao_Individual varchar(255) = NULL,
-@Cartao_Foto_Portaria varchar(255) = NULL,
-@Cartao_Enter_Para_Agrupamento varchar(255) = NULL,
-@Cartao_Imprimir_FreePass varchar(255) = NULL,
-@Cartao_Palavra_Chave_FrePass varchar(255) = NULL,
-@Cartao_RG_Obrigatorio varchar(255) = NULL,
-@Cartao_Cobrar_Servico_Sobre_Consumacao varchar(255) = NULL,
-@Cartao_Imprimir_Nome_Cliente_Ponto_Producao varchar(255) = NULL,
+@Consumação_Individual_por_Cartão varchar(255) = NULL,
+@Foto_Portaria int = NULL,
+@Enter_Para_Agrupamento varchar(255) = NULL,
+@Imprimir_Free_Pass varchar(255) = NULL,
+@Palavra_Chave_Free_Pass varchar(255) = NULL,
+@RG_Obrigatório_Portaria int = NULL,
+@Cobrar_Serviço_Sobre_Consumação_Mínima varchar(255) = NULL,
+@Imprimir_Nome_Cliente_no_Ponto_Produção varchar(255) = NULL,
 @Cartão_Pré_Pago varchar(255) = NULL,
-@Cartao_Limpar_Cadastro_Portaria_Abatimento_Pre_Pago varchar(255) = NULL,
-@Cartao_Imprimir_Conferencia_Recebimento_Pre_Pago varchar(255) = NULL,
-@Cartao_Busca_Telefone_Portaria varchar(255) = NULL,
+@Limpar_Cadastro_Portaria_no_Abatimento_Pré_Pago varchar(255) = NULL,
+@Imprimir_Conferência_no_Recebimento_Pré_Pago varchar(255) = NULL,
+@Busca_Por_Telefone_na_Portaria int = NULL,
 @Cartao_Ticket_1_a_1 varchar(255) = NULL,
-@Cartao_Happy_Hour_Habilitado varchar(255) = NULL,
-@Cartao_Controle_Menor_Idade varchar(255) = NULL
+@Happy_Hour_Ativado varchar(255) = NULL,
+@Controle_de_Menor_Idade int = NULL
 AS
-UPDATE [Configurações Cartão] SET [Cartão Pré Pago] = @Cartão_Pré_Pago
+UPDATE [Configurações Cartão] SET [Cobrar Consumação] = @Cobrar_Consumação, [Valor Consumação Homem] = @Valor_Consumação_Homem, [Valor Consumação Mulher] = @Valor_Consumação_Mulher, [Valor Limite Homem] = @Valor_Limite_Homem, [Cadastro de Portaria] = @Cadastro_de_Portaria, [Necessário Gerar Cartões] = @Necessário_Gerar_Cartões, [Ingresso Obrigatório Portaria] = @Ingresso_Obrigatório_Portaria, [Gerar Cartão Automático] = @Gerar_Cartão_Automático, [Liberar Micro Terminal] = @Liberar_Micro_Terminal, [Exibir Nomes Recebimento] = @Exibir_Nomes_Recebimento, [Bloquear Cartão Após Venda] = @Bloquear_Cartão_Após_Venda, [Cadastrar Mala Direta] = @Cadastrar_Mala_Direta, [Não Cobrar Serviço Abaixo Consumação] = @Não_Cobrar_Serviço_Abaixo_Consumação, [Não Exibir Total Cartão] = @Não_Exibir_Total_Cartão, [Entrar Mapa Sem Perguntar] = @Entrar_Mapa_Sem_Perguntar, [Entregar na Mesa] = @Entregar_na_Mesa, [Happy Hour Inicio] = @Happy_Hour_Inicio, [Happy Hour Fim] = @Happy_Hour_Fim, [Consumação Individual por Cartão] = @Consumação_Individual_por_Cartão, [Foto Portaria] = @Foto_Portaria, [Enter Para Agrupamento] = @Enter_Para_Agrupamento, [Imprimir Free Pass] = @Imprimir_Free_Pass, [Palavra Chave Free Pass] = @Palavra_Chave_Free_Pass, [RG Obrigatório Portaria] = @RG_Obrigatório_Portaria, [Cobrar Serviço Sobre Consumação Mínima] = @Cobrar_Serviço_Sobre_Consumação_Mínima, [Imprimir Nome Cliente no Ponto Produção] = @Imprimir_Nome_Cliente_no_Ponto_Produção, [Cartão Pré Pago] = @Cartão_Pré_Pago, [Limpar Cadastro Portaria no Abatimento Pré Pago] = @Limpar_Cadastro_Portaria_no_Abatimento_Pré_Pago, [Imprimir Conferência no Recebimento Pré Pago] = @Imprimir_Conferência_no_Recebimento_Pré_Pago, [Busca Por Telefone na Portaria] = @Busca_Por_Telefone_na_Portaria, [Happy Hour Ativado] = @Happy_Hour_Ativado WHERE [Controle de Menor Idade] = @Controle_de_Menor_Idade
+GO
+CREATE PROCEDURE [Configuracao_Compras_Update]
+@Compras_Endereco_Email varchar(255) = NULL,
+@Nome_do_Email varchar(255) = NULL,
+@Compras_Servidor_SMTP varchar(255) = NULL,
+@Enviar_Pedido_Email bit = NULL,
+@Compras_SMTPUsuario varchar(255) = NULL,
+@Compras_SMTPSenha varchar(255) = NULL,
+@Atualizar_Custo_dos_Produtos_Compostos decimal(18,4) = NULL
+AS
+UPDATE [Configurações Compras] SET [Nome do Email] = @Nome_do_Email, [Enviar Pedido Email] = @Enviar_Pedido_Email, [Atualizar Custo dos Produtos Compostos] = @Atualizar_Custo_dos_Produtos_Compostos
 GO
 CREATE PROCEDURE [Configuracao_Contas_Update]
-@p1 varchar(255) = NULL,
-@Conta_Receber_Sem_Imprimir_Produtos varchar(255) = NULL,
-@Conta_Receber_Sem_Impressao_DeConferencia varchar(255) = NULL,
-@Conta_Frase_Servico_NaoObrigatoria varchar(255) = NULL,
-@Conta_Imprimir_Produtos_Preco_Zero varchar(255) = NULL,
-@Conta_Exibir_Fracoes_Conta varchar(255) = NULL,
-@Conta_Fechar_Para_Operador varchar(255) = NULL,
-@Conta_Exibir_Todos_Atendentes_NaConta varchar(255) = NULL,
-@Conta_Senha_Para_Fechar_F6 varchar(255) = NULL,
-@Conta_Imprimir_Tempo_Permanencia varchar(255) = NULL,
-@Conta_Exibir_Msg_Troco varchar(255) = NULL,
-@Conta_Imprimir_Via_Cliente_Conta_Assinada varchar(255) = NULL,
-@Conta_Pedir_Dados_Cheque varchar(255) = NULL,
+@Imprimir_Comprovante_Pagamento varchar(255) = NULL,
+@Permitir_Receber_Sem_Imprimir_Produtos varchar(255) = NULL,
+@Permitir_Receber_Sem_Imprimir_Conferência varchar(255) = NULL,
+@Imprimir_Frase_Serviço_Não_Obrigatório varchar(255) = NULL,
+@Imprimir_Produtos_Preço_Zero bit = NULL,
+@Exibir_Frações_na_Conta varchar(255) = NULL,
+@Fechar_Conta_Operador varchar(255) = NULL,
+@Exibir_Todos_Atendentes_na_Conta varchar(255) = NULL,
+@Senha_para_Fechar_F6 varchar(255) = NULL,
+@Exibir_Tempo_Permanência int = NULL,
+@Exibir_Mensagem_Troco varchar(255) = NULL,
+@Imprimir_Via_Cliente_Conta_Assinada varchar(255) = NULL,
+@Pedir_Dados_Cheque varchar(255) = NULL,
 @Conta_Imprimir_Total_Pessoa varchar(255) = NULL,
-@Conta_Numero_Pessoas_Padrao decimal(18,4) = NULL,
-@Conta_Contra_Vale_Obrigatorio varchar(255) = NULL,
-@Conta_Valor_Minimo_Contra_Vale varchar(255) = NULL,
-@Conta_Maximo_Repique varchar(255) = NULL,
+@Número_Pessoas_Padrão_Conta int = NULL,
+@Contra_Vale_Obrigatório varchar(255) = NULL,
+@Valor_Mínimo_Contra_Vale decimal(18,4) = NULL,
+@Máximo_Valor_Repique decimal(18,4) = NULL,
 @Conta_Msg_Promocional1 varchar(255) = NULL,
 @Conta_Msg_Promocional2 varchar(255) = NULL,
 @Conta_Msg_Promocional3 varchar(255) = NULL,
-@Conta_NaoPermitir_Fechamento_F4 varchar(255) = NULL,
-@Conta_NaoPermitir_Fechamento_F5 varchar(255) = NULL,
-@Conta_Pedir_Senha_Reabertura varchar(255) = NULL,
-@Conta_Imprimir_Primeiro_Pedido varchar(255) = NULL,
-@Conta_Imprimir_Tempo_Permanencia2 varchar(255) = NULL,
+@Não_Permitir_Fechamento_F4 varchar(255) = NULL,
+@Não_Permitir_Fechamento_F5 varchar(255) = NULL,
+@Pedir_Senha_Reabertura_de_Conta varchar(255) = NULL,
+@Exibir_Primeiro_Pedido varchar(255) = NULL,
+@Conta_Imprimir_Tempo_Permanencia varchar(255) = NULL,
 @Conta_Senha_Para_Receber_Valor_Abaixo_Total varchar(255) = NULL,
 @Conta_Asterisco_Finaliza varchar(255) = NULL,
-@Conta_Imprime_Produto_2_Linha varchar(255) = NULL,
-@Conta_Imprime_Cupom_Senha_Expandido varchar(255) = NULL,
-@Conta_Imprime_Observacao_Produto varchar(255) = NULL,
+@Imprime_Produto_2_Linhas varchar(255) = NULL,
+@Imprime_Cupom_Como_Senha_Expandido varchar(255) = NULL,
+@Imprime_Observacao_do_Produto varchar(255) = NULL,
 @Conta_Identificar_Consumidor varchar(255) = NULL,
-@Conta_Texto_Identifica_Consumidor varchar(255) = NULL,
-@Conta_Alertar_Repique_Dinheiro varchar(255) = NULL,
+@Texto_Identifica_Consumidor varchar(255) = NULL,
+@Alertar_Repique_Dinheiro varchar(255) = NULL,
 @EndProcon varchar(255) = NULL,
 @EndAlerj varchar(255) = NULL,
 @TelProcon varchar(255) = NULL,
 @TelAlerj varchar(255) = NULL,
-@Conta_Perguntar_Se_Imprimir_Produtos_Ponto_Producao varchar(255) = NULL,
+@PerguntarDesejaImprimirProdutosPontoProducao varchar(255) = NULL,
 @ImprimeHoraConferenciaProduto datetime = NULL,
-@Conta_Imprimir_Valores_Na_Conferencia_De_Conta varchar(255) = NULL,
+@ImprimirValoresConferenciaConta decimal(18,4) = NULL,
 @ImprimirSomenteNomeESaldoParaRecebimentoAssinada varchar(255) = NULL
 AS
-UPDATE [Configurações Conta] SET [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] = @ImprimirSomenteNomeESaldoParaRecebimentoAssinada
+UPDATE [Configurações Conta] SET [Imprimir Comprovante Pagamento] = @Imprimir_Comprovante_Pagamento, [Permitir Receber Sem Imprimir Produtos] = @Permitir_Receber_Sem_Imprimir_Produtos, [Permitir Receber Sem Imprimir Conferência] = @Permitir_Receber_Sem_Imprimir_Conferência, [Imprimir Frase Serviço Não Obrigatório] = @Imprimir_Frase_Serviço_Não_Obrigatório, [Imprimir Produtos Preço Zero] = @Imprimir_Produtos_Preço_Zero, [Exibir Frações na Conta] = @Exibir_Frações_na_Conta, [Fechar Conta  Operador] = @Fechar_Conta_Operador, [Exibir Todos Atendentes na Conta] = @Exibir_Todos_Atendentes_na_Conta, [Senha para Fechar F6] = @Senha_para_Fechar_F6, [Exibir Tempo Permanência] = @Exibir_Tempo_Permanência, [Exibir Mensagem Troco] = @Exibir_Mensagem_Troco, [Imprimir Via Cliente Conta Assinada] = @Imprimir_Via_Cliente_Conta_Assinada, [Pedir Dados Cheque] = @Pedir_Dados_Cheque, [Contra Vale Obrigatório] = @Contra_Vale_Obrigatório, [Valor Mínimo Contra Vale] = @Valor_Mínimo_Contra_Vale, [Máximo Valor Repique] = @Máximo_Valor_Repique, [Não Permitir Fechamento F4] = @Não_Permitir_Fechamento_F4, [Não Permitir Fechamento F5] = @Não_Permitir_Fechamento_F5, [Pedir Senha Reabertura de Conta] = @Pedir_Senha_Reabertura_de_Conta, [Exibir Primeiro Pedido] = @Exibir_Primeiro_Pedido, [Imprime Produto 2 Linhas] = @Imprime_Produto_2_Linhas, [Imprime Cupom Como Senha Expandido] = @Imprime_Cupom_Como_Senha_Expandido, [Imprime Observacao do Produto] = @Imprime_Observacao_do_Produto, [Texto Identifica Consumidor] = @Texto_Identifica_Consumidor, [Alertar Repique Dinheiro] = @Alertar_Repique_Dinheiro, [PerguntarDesejaImprimirProdutosPontoProducao] = @PerguntarDesejaImprimirProdutosPontoProducao, [ImprimirValoresConferenciaConta] = @ImprimirValoresConferenciaConta, [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] = @ImprimirSomenteNomeESaldoParaRecebimentoAssinada WHERE [Número Pessoas Padrão Conta] = @Número_Pessoas_Padrão_Conta
 GO
 CREATE PROCEDURE [Configuracao_Controles_Update]
-@p1 varchar(255) = NULL,
-@Controle_Nao_Usar_Cartao varchar(255) = NULL,
-@Controle_Nao_Usar_Balcao varchar(255) = NULL,
-@Controle_Nao_Usar_Delivery varchar(255) = NULL,
-@Controle_Fidelidade varchar(255) = NULL,
-@Controle_Exibir_Mensagem_Assinada_Bloqueada varchar(255) = NULL,
-@Controle_Usar_Busca_Cliente_Loja varchar(255) = NULL,
+@Não_Usar_Tela_Mesas bit = NULL,
+@Não_Usar_Tela_Cartão bit = NULL,
+@Não_Usar_Tela_Balcão bit = NULL,
+@Não_Usar_Tela_Delivery bit = NULL,
+@Controle_de_Fidelidade int = NULL,
+@Exibir_Mensagem_Pendura_Bloqueada_Delivery bit = NULL,
+@Usar_Busca_de_Cliente_por_Loja bit = NULL,
 @Controle_Usar_Copa_4 varchar(255) = NULL,
 @Controle_Usar_Copa_5 varchar(255) = NULL,
 @Controle_Usar_Copa_6 varchar(255) = NULL,
@@ -6942,17 +7030,17 @@ CREATE PROCEDURE [Configuracao_Controles_Update]
 @Controle_Usar_Copa_8 varchar(255) = NULL,
 @Controle_Usar_Copa_9 varchar(255) = NULL,
 @Controle_Usar_Copa_10 varchar(255) = NULL,
-@Controle_Copia_Dados_Local varchar(255) = NULL,
-@Controle_Fornecedor_Obrigatorio_Cadastro_Produtos varchar(255) = NULL,
-@Controle_Permitir_Bloquear_Preco_Compra_Produto_Composto varchar(255) = NULL,
-@Controle_Senha_Teclado_Virtual varchar(255) = NULL,
-@Controle_Contabilizar_Ticket_Medio_Produto varchar(255) = NULL,
-@Controle_Ticket_Medio_Na_Tela varchar(255) = NULL,
+@Copia_Dados_Local varchar(255) = NULL,
+@Fornecedor_Obrigatório_no_Cadastro_de_Produtos varchar(255) = NULL,
+@Permitir_Alterar_Preço_Compra_Produto_Composto decimal(18,4) = NULL,
+@senha_teclado_virtual int = NULL,
+@contabilizar_ticket_medio_produto decimal(18,4) = NULL,
+@ticket_medio_na_tela decimal(18,4) = NULL,
 @HoraInicioInventarioSPED datetime = NULL,
 @GeraBlocoHMensal varchar(255) = NULL,
 @GeraBlocoHFev varchar(255) = NULL,
-@Controle_Solicitar_Sangria varchar(255) = NULL,
-@Controle_Valor_Sangria varchar(255) = NULL,
+@Solicitar_Sangria bit = NULL,
+@Valor_Sangria decimal(18,4) = NULL,
 @Controle_NFe_Reclassificacao_Caixa varchar(255) = NULL,
 @RegiaoObrigatoria varchar(255) = NULL,
 @Bloqueio_Vendas varchar(255) = NULL,
@@ -6967,55 +7055,96 @@ CREATE PROCEDURE [Configuracao_Controles_Update]
 @NULL varchar(255) = NULL,
 @Booleano bit = NULL,
 @Booleano2 bit = NULL,
-@Controle_Teclado_Virtual_Para_Buscar_Cliente_Assinada varchar(255) = NULL,
-@Controle_Adicionar_Cliente_Assinada_com_Tecla_Enter varchar(255) = NULL,
-@Controle_Receber_Com_Enter_telas_Touch varchar(255) = NULL,
+@Teclado_Virtual_Para_Buscar_Cliente_Assinada int = NULL,
+@Adicionar_Cliente_Assinada_com_Tecla_Enter int = NULL,
+@Receber_Com_Enter_telas_Touch varchar(255) = NULL,
 @ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal bit = NULL,
 @EntradaMercadoriaBaixarXMLNFe varchar(255) = NULL,
 @EntradaMercadoriaValidarNFeOnline varchar(255) = NULL
 AS
-UPDATE [Configurações Controles] SET [GeraBlocoHMensal] = @GeraBlocoHMensal, [GeraBlocoHFev] = @GeraBlocoHFev, [LancarDespedicioCancelamentoItem] = @LancarDespedicioCancelamentoItem, [BaixarDespedicioFechamentoCaixa] = @BaixarDespedicioFechamentoCaixa, [ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal] = @ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal
+UPDATE [Configurações Controles] SET [Não Usar Tela Mesas] = @Não_Usar_Tela_Mesas, [Não Usar Tela Cartão] = @Não_Usar_Tela_Cartão, [Não Usar Tela Balcão] = @Não_Usar_Tela_Balcão, [Não Usar Tela Delivery] = @Não_Usar_Tela_Delivery, [Exibir Mensagem Pendura Bloqueada Delivery] = @Exibir_Mensagem_Pendura_Bloqueada_Delivery, [Usar Busca de Cliente por Loja] = @Usar_Busca_de_Cliente_por_Loja, [Copia Dados Local] = @Copia_Dados_Local, [Fornecedor Obrigatório no Cadastro de Produtos] = @Fornecedor_Obrigatório_no_Cadastro_de_Produtos, [Permitir Alterar Preço Compra Produto Composto] = @Permitir_Alterar_Preço_Compra_Produto_Composto, [senha_teclado_virtual] = @senha_teclado_virtual, [contabilizar_ticket_medio_produto] = @contabilizar_ticket_medio_produto, [ticket_medio_na_tela] = @ticket_medio_na_tela, [GeraBlocoHMensal] = @GeraBlocoHMensal, [GeraBlocoHFev] = @GeraBlocoHFev, [Solicitar_Sangria] = @Solicitar_Sangria, [Valor_Sangria] = @Valor_Sangria, [LancarDespedicioCancelamentoItem] = @LancarDespedicioCancelamentoItem, [BaixarDespedicioFechamentoCaixa] = @BaixarDespedicioFechamentoCaixa, [Teclado_Virtual_Para_Buscar_Cliente_Assinada] = @Teclado_Virtual_Para_Buscar_Cliente_Assinada, [Adicionar_Cliente_Assinada_com_Tecla_Enter] = @Adicionar_Cliente_Assinada_com_Tecla_Enter, [Receber_Com_Enter_telas_Touch] = @Receber_Com_Enter_telas_Touch, [ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal] = @ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal WHERE [Controle de Fidelidade] = @Controle_de_Fidelidade
+GO
+CREATE PROCEDURE [Configuracao_Entregas_Update]
+@Entrega_Taxa decimal(18,4) = NULL,
+@Taxa_Entrega_Porcentagem decimal(18,4) = NULL,
+@Habilitar_Entrega_Programada bit = NULL,
+@Imprimir_Dados_Cliente_no_Pedido bit = NULL,
+@Imprimir_Cupom_na_Expedição bit = NULL,
+@Tempo_Limite_Padrão decimal(18,4) = NULL,
+@Muda_Cor_Faltando_Quanto_para_Padrão decimal(18,4) = NULL,
+@Muda_Cor_Faltando_Quanto_para_Hora_Combinada decimal(18,4) = NULL,
+@Entregas_Indentificador_Modelo varchar(255) = NULL,
+@Entregas_Identificador_Porta varchar(255) = NULL,
+@Imprimir_Comprovante_Troco_no_Caixa bit = NULL,
+@Usar_Cadastro_de_Ruas_e_CEP bit = NULL,
+@Imprimir_Todos_Produtos_no_Relançamento bit = NULL,
+@Usar_Controle_de_Tempo_de_Pedidos bit = NULL,
+@Entrega_Nao_Imprimir_Cupom_Entregador varchar(255) = NULL,
+@Habilitar_Pedido_em_Espera bit = NULL,
+@Entrega_Solicitar_Operador varchar(255) = NULL,
+@NumeroEntregaPadrao decimal(18,4) = NULL,
+@Taxa_de_Entrega_por_Quantidade decimal(18,4) = NULL,
+@Usar_Central_de_Entregas bit = NULL,
+@Entrega_Central_Entega varchar(255) = NULL,
+@Numero_Loja_Central int = NULL,
+@Alerta_Historico_Cliente varchar(255) = NULL,
+@Avisar_Cliente_Inativo bit = NULL,
+@Nº_Dias_Cliente_Inativo int = NULL,
+@Avisar_Aniversariante_do_Mes int = NULL,
+@EP_Sinal decimal(18,4) = NULL,
+@EP_MSG varchar(255) = NULL,
+@Imprimir_Conferencia_Finalizacao bit = NULL,
+@Imprimir_Conferencia_Expedicao_Pedido bit = NULL
+AS
+UPDATE [Configurações Entrega] SET [Taxa Entrega Porcentagem] = @Taxa_Entrega_Porcentagem, [Habilitar Entrega Programada] = @Habilitar_Entrega_Programada, [Imprimir Dados Cliente no Pedido] = @Imprimir_Dados_Cliente_no_Pedido, [Imprimir Cupom na Expedição] = @Imprimir_Cupom_na_Expedição, [Tempo Limite Padrão] = @Tempo_Limite_Padrão, [Muda Cor Faltando Quanto para Padrão] = @Muda_Cor_Faltando_Quanto_para_Padrão, [Muda Cor Faltando Quanto para Hora Combinada] = @Muda_Cor_Faltando_Quanto_para_Hora_Combinada, [Imprimir Comprovante Troco no Caixa] = @Imprimir_Comprovante_Troco_no_Caixa, [Usar Cadastro de Ruas e CEP] = @Usar_Cadastro_de_Ruas_e_CEP, [Imprimir Todos Produtos no Relançamento] = @Imprimir_Todos_Produtos_no_Relançamento, [Usar Controle de Tempo de Pedidos] = @Usar_Controle_de_Tempo_de_Pedidos, [Habilitar Pedido em Espera] = @Habilitar_Pedido_em_Espera, [Taxa de Entrega por Quantidade] = @Taxa_de_Entrega_por_Quantidade, [Usar Central de Entregas] = @Usar_Central_de_Entregas, [Alerta Historico Cliente] = @Alerta_Historico_Cliente, [Avisar Cliente Inativo] = @Avisar_Cliente_Inativo, [Avisar Aniversariante do Mes] = @Avisar_Aniversariante_do_Mes, [Imprimir_Conferencia_Finalizacao] = @Imprimir_Conferencia_Finalizacao, [Imprimir_Conferencia_Expedicao_Pedido] = @Imprimir_Conferencia_Expedicao_Pedido WHERE [Numero Loja Central] = @Numero_Loja_Central AND [Nº Dias Cliente Inativo] = @Nº_Dias_Cliente_Inativo
+GO
+CREATE PROCEDURE [Configuracao_Entregas_Update_Servidor]
+@Tempo_Entrega_Padrão varchar(255) = NULL,
+@Numero_de_Pedidos_Entregue_no_Tempo_Padrão int = NULL,
+@Tempo_Adicional_para_Pedidos varchar(255) = NULL
+AS
+UPDATE [Configurações Entrega] SET [Tempo Entrega Padrão] = @Tempo_Entrega_Padrão, [Tempo Adicional para Pedidos] = @Tempo_Adicional_para_Pedidos WHERE [Numero de Pedidos Entregue no Tempo Padrão] = @Numero_de_Pedidos_Entregue_no_Tempo_Padrão
 GO
 CREATE PROCEDURE [Configuracao_Geral_Update]
-@p1 varchar(255) = NULL,
-@Geral_Bairro varchar(255) = NULL,
-@Geral_DDD varchar(255) = NULL,
-@Geral_Pais varchar(255) = NULL,
+@Nº_Loja int = NULL,
+@Bairro varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@País varchar(255) = NULL,
 @multilojas varchar(255) = NULL,
-@Vendas_Pedir_Dados_Consumidor_ECF varchar(255) = NULL,
-@Geral_Email varchar(255) = NULL,
+@Pedir_Dados_Consumidor_ECF varchar(255) = NULL,
+@Email varchar(255) = NULL,
 @ConcessaoDF varchar(255) = NULL,
 @EnderecoCliFinalNaNfeRetornoConsignacao varchar(255) = NULL,
 @EnderecoCliFinalNaNfeRetornoComodato varchar(255) = NULL
 AS
-UPDATE [Configurações Geral] SET [ConcessaoDF] = @ConcessaoDF, [EnderecoCliFinalNaNfeRetornoConsignacao] = @EnderecoCliFinalNaNfeRetornoConsignacao, [EnderecoCliFinalNaNfeRetornoComodato] = @EnderecoCliFinalNaNfeRetornoComodato
+UPDATE [Configurações Geral] SET [Bairro] = @Bairro, [DDD] = @DDD, [País] = @País, [Pedir Dados Consumidor ECF] = @Pedir_Dados_Consumidor_ECF, [Email] = @Email, [ConcessaoDF] = @ConcessaoDF, [EnderecoCliFinalNaNfeRetornoConsignacao] = @EnderecoCliFinalNaNfeRetornoConsignacao, [EnderecoCliFinalNaNfeRetornoComodato] = @EnderecoCliFinalNaNfeRetornoComodato WHERE [Nº Loja] = @Nº_Loja
 GO
 CREATE PROCEDURE [Configuracao_Perifericos_Update]
-@p1 varchar(255) = NULL,
-@Perifericos_NaoImprimir_Codigo_Interno_NoCupom varchar(255) = NULL,
-@Perifericos_Modelo_ECF varchar(255) = NULL,
+@Imprimir_Conferência_Produtos varchar(255) = NULL,
+@Não_Imprimir_Código_Interno_Cupom int = NULL,
+@Modelo_ECF varchar(255) = NULL,
 @Perifericos_Serie_ECF varchar(255) = NULL,
-@Perifericos_Modelo_Gaveta varchar(255) = NULL,
-@Perifericos_Controle_Abertura_Gaveta varchar(255) = NULL,
+@Modelo_Gaveta varchar(255) = NULL,
+@Controle_Abertura_Gaveta int = NULL,
 @Perifericos_Display_Torre varchar(255) = NULL,
-@Perifericos_Serial_Display_Torre varchar(255) = NULL,
-@Perifericos_PinPad_Pendura varchar(255) = NULL,
-@Perifericos_Etiqueta_Balanca varchar(255) = NULL,
+@Serial_Display_Torre_Cliente varchar(255) = NULL,
+@Modelo_PinPad_Pendura varchar(255) = NULL,
+@Modelo_Etiqueta_Balança varchar(255) = NULL,
+@Caminho_TEF_Discado varchar(255) = NULL,
 @Perifericos_Caminho_TEF_Discado varchar(255) = NULL,
-@Perifericos_Caminho_TEF_Discado2 varchar(255) = NULL,
-@Perifericos_Vias_TEF varchar(255) = NULL,
-@Perifericos_TEF_Varios_Cupons_Cartao varchar(255) = NULL,
-@Perifericos_Serial_PinPad_Pendura varchar(255) = NULL,
+@Número_Vias_TEF int = NULL,
+@Dividir_Vários_Cupons_Para_Cartão_Crédito varchar(255) = NULL,
+@Serial_PinPad_Pendura varchar(255) = NULL,
 @Bematech_Restaurante varchar(255) = NULL,
-@Perifericos_Balanca_Serial varchar(255) = NULL,
-@Perifericos_Balanca_Bits_Segundo varchar(255) = NULL,
-@Perifericos_Balanca_Paridade varchar(255) = NULL,
-@Perifericos_Balanca_Bits_Dados varchar(255) = NULL,
-@Perifericos_Balanca_Bits_Parada varchar(255) = NULL,
-@Perifericos_Senha_Abertura_Gaveta varchar(255) = NULL,
+@Balança_Porta_Serial int = NULL,
+@Balança_Bits_por_Segundo varchar(255) = NULL,
+@Balança_Paridade varchar(255) = NULL,
+@Balança_Bits_de_Dados varchar(255) = NULL,
+@Balança_Bits_de_Parada varchar(255) = NULL,
+@Senha_Abertura_Gaveta varchar(255) = NULL,
 @Perifericos_Serial_ECF varchar(255) = NULL,
 @multilojas varchar(255) = NULL,
-@Perifericos_Caminho_TEF_Hipercard varchar(255) = NULL,
+@Caminho_TEF_Hipercard varchar(255) = NULL,
 @Perifericos_GECF_Remoto varchar(255) = NULL,
 @Perifericos_TEF_Direcao varchar(255) = NULL,
 @Perifericos_Balanca_Protocolo varchar(255) = NULL,
@@ -7024,54 +7153,54 @@ CREATE PROCEDURE [Configuracao_Perifericos_Update]
 @CaminhoArquivoIntegracaoCatraca text = NULL,
 @MascaraIntegracaoCatraca varchar(255) = NULL,
 @RecebimentoComanda varchar(255) = NULL,
-@Perifericos_Imprimir_Relatorios_na_Impressora_de_Caixa varchar(255) = NULL
+@ImprimirRelatoriosImpressoraCaixa bit = NULL
 AS
-UPDATE [Configurações Periféricos] SET [IPServidorTEF] = @IPServidorTEF, [CaminhoArquivoIntegracaoCatraca] = @CaminhoArquivoIntegracaoCatraca, [MascaraIntegracaoCatraca] = @MascaraIntegracaoCatraca, [RecebimentoComanda] = @RecebimentoComanda WHERE [CodigoEmpresaTEF] = @CodigoEmpresaTEF
+UPDATE [Configurações Periféricos] SET [Imprimir Conferência Produtos] = @Imprimir_Conferência_Produtos, [Não Imprimir Código Interno Cupom] = @Não_Imprimir_Código_Interno_Cupom, [Modelo ECF] = @Modelo_ECF, [Modelo Gaveta] = @Modelo_Gaveta, [Serial Display Torre Cliente] = @Serial_Display_Torre_Cliente, [Modelo PinPad Pendura] = @Modelo_PinPad_Pendura, [Modelo Etiqueta Balança] = @Modelo_Etiqueta_Balança, [Caminho TEF Discado] = @Caminho_TEF_Discado, [Dividir Vários Cupons Para Cartão Crédito] = @Dividir_Vários_Cupons_Para_Cartão_Crédito, [Serial PinPad Pendura] = @Serial_PinPad_Pendura, [Balança Porta Serial] = @Balança_Porta_Serial, [Balança Bits por Segundo] = @Balança_Bits_por_Segundo, [Balança Paridade] = @Balança_Paridade, [Balança Bits de Dados] = @Balança_Bits_de_Dados, [Balança Bits de Parada] = @Balança_Bits_de_Parada, [Senha Abertura Gaveta] = @Senha_Abertura_Gaveta, [Caminho TEF Hipercard] = @Caminho_TEF_Hipercard, [IPServidorTEF] = @IPServidorTEF, [CaminhoArquivoIntegracaoCatraca] = @CaminhoArquivoIntegracaoCatraca, [MascaraIntegracaoCatraca] = @MascaraIntegracaoCatraca, [RecebimentoComanda] = @RecebimentoComanda, [ImprimirRelatoriosImpressoraCaixa] = @ImprimirRelatoriosImpressoraCaixa WHERE [Controle Abertura Gaveta] = @Controle_Abertura_Gaveta AND [Número Vias TEF] = @Número_Vias_TEF AND [CodigoEmpresaTEF] = @CodigoEmpresaTEF
 GO
 CREATE PROCEDURE [Configuracao_Vendas_Update]
-@p1 varchar(255) = NULL,
-@Vendas_Valor_Servico varchar(255) = NULL,
-@Vendas_Pedir_Atendente varchar(255) = NULL,
+@Cobrar_Serviço bit = NULL,
+@Valor_Serviço decimal(18,4) = NULL,
+@Pedir_Atendente varchar(255) = NULL,
 @Vendas_Codigo_Barras varchar(255) = NULL,
-@Vendas_Cobrar_Fracoes_Pelo_Preco_Maior varchar(255) = NULL,
+@Cobrar_Frações_Pelo_Preço_Maior decimal(18,4) = NULL,
 @Vendas_Pedir_Senha_Cancelamento varchar(255) = NULL,
-@Vendas_Enter_Para_Cardapio varchar(255) = NULL,
-@Vendas_Nao_Imprimir_ProdutosF3 varchar(255) = NULL,
+@Enter_Para_Cardápio varchar(255) = NULL,
+@Não_Imprimir_Produtos_F3 varchar(255) = NULL,
 @Vendas_Cabecalho_Pedido varchar(255) = NULL,
-@Vendas_Ocultar_Detalhes_Mapa varchar(255) = NULL,
-@Vendas_Bloquear_Enter_Mapa varchar(255) = NULL,
-@Vendas_Controle_Tablita varchar(255) = NULL,
+@Ocultar_Detalhes_Mapa varchar(255) = NULL,
+@Bloquear_Enter_Para_Mapa varchar(255) = NULL,
+@Controle_de_Tablita int = NULL,
 @Vendas_Nao_Arrendondar_UmTerco_Relatorios varchar(255) = NULL,
 @Vendas_NDiasPendura varchar(255) = NULL,
 @Vendas_Numeracao_Inicial_Mesa varchar(255) = NULL,
 @Vendas_Numeracao_Final_Mesa varchar(255) = NULL,
-@Vendas_Baixar_Estoque_OnLine varchar(255) = NULL,
-@Vendas_Busca_Padrao_Pedura decimal(18,4) = NULL,
+@Baixar_Estoque_On_Line varchar(255) = NULL,
+@Busca_Padrão_Pendura varchar(255) = NULL,
 @Vendas_Pedir_Senha_Pendura varchar(255) = NULL,
-@Vendas_Senha_Para_Cortesia varchar(255) = NULL,
-@Vendas_Texto_Servico varchar(255) = NULL,
-@Vendas_Checar_Importacao_Tabela_Precos varchar(255) = NULL,
-@Vendas_Checar_Importacao_Clientes varchar(255) = NULL,
-@Vendas_Usar_Observacao_Por_Subgrupo varchar(255) = NULL,
+@Senha_Para_Cortesia varchar(255) = NULL,
+@Texto_Serviço varchar(255) = NULL,
+@Checar_Importação_Tabela_Produtos int = NULL,
+@Checar_Importação_Clientes int = NULL,
+@Usar_Observações_por_Subgrupo varchar(255) = NULL,
 @Vendas_CortesiaExclusivo varchar(255) = NULL,
-@Vendas_Imprimir_Comprovante_Transferencia_Mesa varchar(255) = NULL,
+@Imprimir_Comprovante_de_Transferência_de_Item varchar(255) = NULL,
 @Vendas_Imprimir_Comprovante_Transferencia_Item varchar(255) = NULL,
-@Vendas_Pedir_Senha_Transferencia_Item varchar(255) = NULL,
+@Pedir_Senha_para_Transferência_de_Item varchar(255) = NULL,
 @Vendas_Procura_Observacao_Codigo varchar(255) = NULL,
 @Vendas_Checar_Importacao_Funcionario varchar(255) = NULL,
-@Vendas_Tecla_Atalho_Sem_Quantidade varchar(255) = NULL,
-@Vendas_Nao_Carrega_Ultimo_Atendente varchar(255) = NULL,
-@Vendas_Pede_Senha_Atendente varchar(255) = NULL,
-@Vendas_Trazer_Itens_Como_Transferidos varchar(255) = NULL,
-@Vendas_Imprimir_Comprovante_Cancelamento_F9 varchar(255) = NULL,
-@Vendas_Desconto_Padrao_Somente_Subtotal varchar(255) = NULL,
-@Vendas_Optar_Por_Repique varchar(255) = NULL,
-@Vendas_RS_Obriga_ID_Consumidor varchar(255) = NULL,
+@Tecla_de_Atalho_sem_Quantidade decimal(18,4) = NULL,
+@Não_Carrega_Ultimo_Atendente varchar(255) = NULL,
+@Pede_Senha_do_Atendente varchar(255) = NULL,
+@Trazer_Itens_Como_Transferidos varchar(255) = NULL,
+@Imprimir_Comprovante_Cancelamento_F9 varchar(255) = NULL,
+@Aplicar_Desconto_Padrão_Somente_Subtotal decimal(18,4) = NULL,
+@Optar_Por_Repique varchar(255) = NULL,
+@RS_Obriga_ID_Consumidor int = NULL,
 @PedirSomenteCPF varchar(255) = NULL,
-@Vendas_GravarServicoComoProduto varchar(255) = NULL,
-@Vendas_Impressao_Pendente varchar(255) = NULL
+@GravarServicoComoProduto varchar(255) = NULL,
+@ImpressaoPendente varchar(255) = NULL
 AS
-UPDATE [Configurações Vendas] SET [PedirSomenteCPF] = @PedirSomenteCPF
+UPDATE [Configurações Vendas] SET [Cobrar Serviço] = @Cobrar_Serviço, [Valor Serviço] = @Valor_Serviço, [Pedir Atendente] = @Pedir_Atendente, [Cobrar Frações Pelo Preço Maior] = @Cobrar_Frações_Pelo_Preço_Maior, [Enter Para Cardápio] = @Enter_Para_Cardápio, [Não Imprimir Produtos F3] = @Não_Imprimir_Produtos_F3, [Ocultar Detalhes Mapa] = @Ocultar_Detalhes_Mapa, [Bloquear Enter Para Mapa] = @Bloquear_Enter_Para_Mapa, [Baixar Estoque On Line] = @Baixar_Estoque_On_Line, [Busca Padrão Pendura] = @Busca_Padrão_Pendura, [Senha Para Cortesia] = @Senha_Para_Cortesia, [Texto Serviço] = @Texto_Serviço, [Checar Importação Tabela Produtos] = @Checar_Importação_Tabela_Produtos, [Checar Importação Clientes] = @Checar_Importação_Clientes, [Usar Observações por Subgrupo] = @Usar_Observações_por_Subgrupo, [Imprimir Comprovante de Transferência de Item] = @Imprimir_Comprovante_de_Transferência_de_Item, [Pedir Senha para Transferência de Item] = @Pedir_Senha_para_Transferência_de_Item, [Tecla de Atalho sem Quantidade] = @Tecla_de_Atalho_sem_Quantidade, [Não Carrega Ultimo Atendente] = @Não_Carrega_Ultimo_Atendente, [Pede Senha do Atendente] = @Pede_Senha_do_Atendente, [Trazer Itens Como Transferidos] = @Trazer_Itens_Como_Transferidos, [Imprimir Comprovante Cancelamento F9] = @Imprimir_Comprovante_Cancelamento_F9, [Aplicar Desconto Padrão Somente Subtotal] = @Aplicar_Desconto_Padrão_Somente_Subtotal, [Optar Por Repique] = @Optar_Por_Repique, [RS_Obriga_ID_Consumidor] = @RS_Obriga_ID_Consumidor, [PedirSomenteCPF] = @PedirSomenteCPF, [GravarServicoComoProduto] = @GravarServicoComoProduto, [ImpressaoPendente] = @ImpressaoPendente WHERE [Controle de Tablita] = @Controle_de_Tablita
 GO
 CREATE PROCEDURE [Configuracoes_Cartao_Seleciona]
 AS
@@ -7097,6 +7226,20 @@ GO
 CREATE PROCEDURE [Configuracoes_FidelidadeWeb_Seleciona]
 AS
 SELECT * FROM [ConfiguracoesFidelidadeWEB]
+GO
+CREATE PROCEDURE [Configuracoes_FidelidadeWeb_Update]
+@FidelidadeWeb bit = NULL,
+@Fidelidade_ExibirSaldodePontosnoRecebimento varchar(255) = NULL,
+@ImprimirSaldo bit = NULL,
+@AbrirTelaFidelidadeWebAutomaticamente bit = NULL,
+@Fidelidade_Servidor varchar(255) = NULL,
+@Fidelidade_DiasParaExpirarOsPontos varchar(255) = NULL,
+@DiasParaConsultarPontos decimal(18,4) = NULL,
+@PontoDobroSemanaAniversario bit = NULL,
+@Fidelidade_FatorDeConversao varchar(255) = NULL,
+@Fidelidade_TempoChecagemEnvioPontoPendencia decimal(18,4) = NULL
+AS
+UPDATE [ConfiguracoesFidelidadeWEB] SET [FidelidadeWeb] = @FidelidadeWeb, [ImprimirSaldo] = @ImprimirSaldo, [AbrirTelaFidelidadeWebAutomaticamente] = @AbrirTelaFidelidadeWebAutomaticamente, [DiasParaConsultarPontos] = @DiasParaConsultarPontos, [PontoDobroSemanaAniversario] = @PontoDobroSemanaAniversario
 GO
 CREATE PROCEDURE [Configuracoes_Geral]
 AS
@@ -7135,25 +7278,25 @@ AS
 SELECT * FROM [TipoNota]
 GO
 CREATE PROCEDURE [Conta_Corrente_Assinada_Delete]
-@p1 varchar(255) = NULL,
+@Data_Caixa datetime = NULL,
 @Nº_Cupom int = NULL,
 @Loja int = NULL,
-@Deletado decimal(18,4) = NULL,
-@OperadorDelete varchar(255) = NULL,
+@Deletado bit = NULL,
+@Operador varchar(255) = NULL,
 @DataDelete datetime = NULL,
 @MotivoDelete varchar(255) = NULL,
 @Nothing varchar(255) = NULL,
-@guidVendaGravar varchar(255) = NULL,
+@GuidVenda varchar(255) = NULL,
 @SelecionaSaldoContaCorrente decimal(18,4) = NULL
 AS
-DELETE FROM [Conta Corrente Assinada] WHERE [Nº Cupom] = @Nº_Cupom AND [Loja] = @Loja AND [Deletado] = @Deletado
+DELETE FROM [Conta Corrente Assinada] WHERE [Data Caixa] = @Data_Caixa AND [Nº Cupom] = @Nº_Cupom AND [Loja] = @Loja AND [Deletado] = @Deletado AND [Operador] = @Operador AND [GuidVenda] = @GuidVenda
 GO
 CREATE PROCEDURE [Conta_Corrente_Assinada_Inserir]
-@p1 varchar(255) = NULL,
+@DayOp datetime = NULL,
 @DayCaixa datetime = NULL,
 @Código_Cliente int = NULL,
-@Entrada decimal(18,4) = NULL,
-@Saida decimal(18,4) = NULL,
+@Entrada bit = NULL,
+@Saida bit = NULL,
 @saldoCliente decimal(18,4) = NULL,
 @Nº_Cupom int = NULL,
 @Nº_Caixa int = NULL,
@@ -7162,7 +7305,7 @@ CREATE PROCEDURE [Conta_Corrente_Assinada_Inserir]
 @p11 bit = NULL,
 @ljCliente decimal(18,4) = NULL,
 @Formata_Variant_Dados varchar(255) = NULL,
-@Pre_Pago decimal(18,4) = NULL,
+@Pre_Pago bit = NULL,
 @cxUnificado decimal(18,4) = NULL,
 @Formata_Variant_Dados2 varchar(255) = NULL,
 @DayMov datetime = NULL,
@@ -7172,16 +7315,16 @@ CREATE PROCEDURE [Conta_Corrente_Assinada_Inserir]
 @NULL varchar(255) = NULL,
 @GuidVenda varchar(255) = NULL,
 @NULL2 varchar(255) = NULL,
-@Entrega_Programada decimal(18,4) = NULL
+@Entrega_Programada bit = NULL
 AS
 INSERT INTO [Conta Corrente Assinada] ([Código Cliente], [Entrada], [Saida], [Nº Cupom], [Nº Caixa], [Loja], [Pre Pago], [Ordem Nota Fiscal], [GuidNfe], [GuidVenda], [Entrega_Programada]) VALUES (@Código_Cliente, @Entrada, @Saida, @Nº_Cupom, @Nº_Caixa, @Loja, @Pre_Pago, @Ordem_Nota_Fiscal, @GuidNfe, @GuidVenda, @Entrega_Programada)
 GO
 CREATE PROCEDURE [Conta_Corrente_Assinada_Insert_Baixa]
-@p1 varchar(255) = NULL,
+@Codigo decimal(18,4) = NULL,
 @Loja int = NULL,
-@Deletado decimal(18,4) = NULL,
+@Deletado bit = NULL,
 @LjCliente decimal(18,4) = NULL,
-@Pre_Pago decimal(18,4) = NULL,
+@Pre_Pago bit = NULL,
 @DataHoraBaixa datetime = NULL,
 @Formata_DataRelatorios_Dados_ST varchar(255) = NULL,
 @Formata_DataRelatorios_Dados_ST2 varchar(255) = NULL
@@ -7202,33 +7345,33 @@ AS
 SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Conta_Corrente_Listagem_Cliente]
-@p1 varchar(255) = NULL,
+@Codigo decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Conta_Corrente_Recalcula_Saldo]
-@p1 varchar(255) = NULL,
+@CONTROLE varchar(255) = NULL,
 @Código_Cliente int = NULL,
 @Loja int = NULL,
 @ValorDiferenca decimal(18,4) = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Conta Corrente Assinada] WHERE (@CONTROLE IS NULL OR [CONTROLE] = @CONTROLE) AND (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Conta_Corrente_Seleciona_Registro]
-@p1 varchar(255) = NULL,
+@Nº_Cupom int = NULL,
 @Data_Caixa datetime = NULL,
 @Loja int = NULL,
 @Nº_Caixa int = NULL,
-@guidVendaGravar varchar(255) = NULL
+@GuidVenda varchar(255) = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@Nº_Caixa IS NULL OR [Nº Caixa] = @Nº_Caixa)
+SELECT * FROM [Conta Corrente Assinada] WHERE (@Nº_Cupom IS NULL OR [Nº Cupom] = @Nº_Cupom) AND (@Loja IS NULL OR [Loja] = @Loja) AND (@Nº_Caixa IS NULL OR [Nº Caixa] = @Nº_Caixa) AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
 GO
 CREATE PROCEDURE [Conta_Corrente_Seleciona_Saldo]
-@p1 varchar(255) = NULL,
+@Código_Cliente int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Conta Corrente Assinada] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Contadores_Carrega_Grade]
 AS
@@ -7240,20 +7383,20 @@ AS
 DELETE FROM [Contadores] WHERE [CRC] = @CRC
 GO
 CREATE PROCEDURE [Contadores_Filtra_Grade_Numerico]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Contadores]
 GO
 CREATE PROCEDURE [Contadores_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Contadores]
 GO
 CREATE PROCEDURE [Contadores_Inserir_Registro]
 @GUID varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @CRC varchar(255) = NULL,
 @NomeContador varchar(255) = NULL,
 @CPF varchar(255) = NULL,
@@ -7272,7 +7415,7 @@ CREATE PROCEDURE [Contadores_Inserir_Registro]
 @Cidade2 varchar(255) = NULL,
 @Estado2 varchar(255) = NULL
 AS
-INSERT INTO [Contadores] ([CRC], [NomeContador], [CPF], [CNPJ], [CEP], [Endereco], [Numero], [Complemento], [Bairro], [DDD], [Telefone], [Fax], [Email], [Cidade], [Estado]) VALUES (@CRC, @NomeContador, @CPF, @CNPJ, @CEP, @Endereco, @Numero, @Complemento, @Bairro, @DDD, @Telefone, @Fax, @Email, @Cidade, @Estado)
+INSERT INTO [Contadores] ([Operador], [CRC], [NomeContador], [CPF], [CNPJ], [CEP], [Endereco], [Numero], [Complemento], [Bairro], [DDD], [Telefone], [Fax], [Email], [Cidade], [Estado]) VALUES (@Operador, @CRC, @NomeContador, @CPF, @CNPJ, @CEP, @Endereco, @Numero, @Complemento, @Bairro, @DDD, @Telefone, @Fax, @Email, @Cidade, @Estado)
 GO
 CREATE PROCEDURE [Contadores_Seleciona_Registro]
 @Codigo varchar(255) = NULL
@@ -7285,8 +7428,8 @@ AS
 SELECT * FROM [Contadores]
 GO
 CREATE PROCEDURE [Contadores_Update_Registro]
-@p1 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @CRCOriginal varchar(255) = NULL,
 @CRC varchar(255) = NULL,
 @NomeContador varchar(255) = NULL,
@@ -7306,10 +7449,10 @@ CREATE PROCEDURE [Contadores_Update_Registro]
 @Cidade2 varchar(255) = NULL,
 @Estado2 varchar(255) = NULL
 AS
-UPDATE [Contadores] SET [CRC] = @CRC, [NomeContador] = @NomeContador, [CPF] = @CPF, [CNPJ] = @CNPJ, [CEP] = @CEP, [Endereco] = @Endereco, [Complemento] = @Complemento, [Bairro] = @Bairro, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [Cidade] = @Cidade, [Estado] = @Estado WHERE [Numero] = @Numero
+UPDATE [Contadores] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [CRC] = @CRC, [NomeContador] = @NomeContador, [CPF] = @CPF, [CNPJ] = @CNPJ, [CEP] = @CEP, [Endereco] = @Endereco, [Complemento] = @Complemento, [Bairro] = @Bairro, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [Cidade] = @Cidade, [Estado] = @Estado WHERE [Numero] = @Numero
 GO
 CREATE PROCEDURE [Contas_Fechadas_Update]
-@p1 varchar(255) = NULL,
+@Nº_Cupom int = NULL,
 @Mesa int = NULL,
 @p3 datetime = NULL,
 @Operador varchar(255) = NULL,
@@ -7327,7 +7470,7 @@ CREATE PROCEDURE [Contas_Fechadas_Update]
 @taxaEntrega decimal(18,4) = NULL,
 @valorDescontoFidelidade decimal(18,4) = NULL
 AS
-UPDATE [Contas Fechadas] SET [Valor Desconto] = @Valor_Desconto, [ValorDescontoCombo] = @ValorDescontoCombo WHERE [Mesa] = @Mesa
+UPDATE [Contas Fechadas] SET [Valor Desconto] = @Valor_Desconto, [ValorDescontoCombo] = @ValorDescontoCombo WHERE [Nº Cupom] = @Nº_Cupom AND [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega]
 @ConfigLojaPadrao decimal(18,4) = NULL
@@ -7345,22 +7488,22 @@ AS
 DELETE FROM [Contas Financeiras] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Financeiras_Filtra_Grade_Numero]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Contas_Financeiras_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Contas_Financeiras_Inserir_Registro]
-@p1 varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Nome_Conta varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @p3 varchar(255) = NULL,
 @Loja int = NULL,
 @Limite varchar(255) = NULL,
@@ -7375,10 +7518,10 @@ CREATE PROCEDURE [Contas_Financeiras_Inserir_Registro]
 @DigitoVerificadorAgencia varchar(255) = NULL,
 @DigitoVerificadorContaCorrente varchar(255) = NULL,
 @NomeFavorecido varchar(255) = NULL,
-@cnpjCpf varchar(255) = NULL,
+@CpfCnpj varchar(255) = NULL,
 @Codigobanco int = NULL
 AS
-INSERT INTO [Contas Financeiras] ([Loja], [Limite], [Nome Agencia], [Conta Corrente], [Conta Caixa], [Código Conta], [CodigoConvenio], [DigitoConvenio], [DigitoVerificadorAgencia], [DigitoVerificadorContaCorrente], [NomeFavorecido], [Codigobanco]) VALUES (@Loja, @Limite, @Nome_Agencia, @Conta_Corrente, @Conta_Caixa, @Código_Conta, @CodigoConvenio, @DigitoConvenio, @DigitoVerificadorAgencia, @DigitoVerificadorContaCorrente, @NomeFavorecido, @Codigobanco)
+INSERT INTO [Contas Financeiras] ([Nome Conta], [Operador], [Loja], [Limite], [Nome Agencia], [Conta Corrente], [Conta Caixa], [Código Conta], [CodigoConvenio], [DigitoConvenio], [DigitoVerificadorAgencia], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Codigobanco]) VALUES (@Nome_Conta, @Operador, @Loja, @Limite, @Nome_Agencia, @Conta_Corrente, @Conta_Caixa, @Código_Conta, @CodigoConvenio, @DigitoConvenio, @DigitoVerificadorAgencia, @DigitoVerificadorContaCorrente, @NomeFavorecido, @CpfCnpj, @Codigobanco)
 GO
 CREATE PROCEDURE [Contas_Financeiras_Seleciona_Registro]
 @Codigo decimal(18,4) = NULL,
@@ -7388,10 +7531,10 @@ AS
 SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Contas_Financeiras_Update_Registro]
-@p1 varchar(255) = NULL,
+@Código_Conta int = NULL,
 @Loja int = NULL,
 @Nome_Conta varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @p5 varchar(255) = NULL,
 @Limite varchar(255) = NULL,
 @Nome_Agencia varchar(255) = NULL,
@@ -7404,10 +7547,10 @@ CREATE PROCEDURE [Contas_Financeiras_Update_Registro]
 @DigitoVerificadorAgencia varchar(255) = NULL,
 @DigitoVerificadorContaCorrente varchar(255) = NULL,
 @NomeFavorecido varchar(255) = NULL,
-@cnpjCpf varchar(255) = NULL,
+@CpfCnpj varchar(255) = NULL,
 @Codigobanco int = NULL
 AS
-UPDATE [Contas Financeiras] SET [Nome Conta] = @Nome_Conta, [Limite] = @Limite, [Nome Agencia] = @Nome_Agencia, [Conta Corrente] = @Conta_Corrente, [Conta Caixa] = @Conta_Caixa, [DigitoConvenio] = @DigitoConvenio, [DigitoVerificadorAgencia] = @DigitoVerificadorAgencia, [DigitoVerificadorContaCorrente] = @DigitoVerificadorContaCorrente, [NomeFavorecido] = @NomeFavorecido WHERE [Loja] = @Loja AND [CodigoConvenio] = @CodigoConvenio AND [Codigobanco] = @Codigobanco
+UPDATE [Contas Financeiras] SET [Nome Conta] = @Nome_Conta, [Operador] = @Operador, [Limite] = @Limite, [Nome Agencia] = @Nome_Agencia, [Conta Corrente] = @Conta_Corrente, [Conta Caixa] = @Conta_Caixa, [DigitoConvenio] = @DigitoConvenio, [DigitoVerificadorAgencia] = @DigitoVerificadorAgencia, [DigitoVerificadorContaCorrente] = @DigitoVerificadorContaCorrente, [NomeFavorecido] = @NomeFavorecido, [CpfCnpj] = @CpfCnpj WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [CodigoConvenio] = @CodigoConvenio AND [Codigobanco] = @Codigobanco
 GO
 CREATE PROCEDURE [Contas_Financeiras_Verifica_Codigo_Existente]
 @Código_Conta int = NULL,
@@ -7440,17 +7583,17 @@ AS
 SELECT * FROM [Contas a Pagar]
 GO
 CREATE PROCEDURE [Contas_Pagar_Delete_Registro]
-@p1 varchar(255) = NULL,
+@N_Controle datetime = NULL,
 @Loja int = NULL,
-@Deletado decimal(18,4) = NULL,
-@OperadorDel varchar(255) = NULL,
+@Deletado bit = NULL,
+@Operador varchar(255) = NULL,
 @DataDel datetime = NULL,
 @MotivoDel varchar(255) = NULL
 AS
-DELETE FROM [Contas a Pagar] WHERE [Loja] = @Loja AND [Deletado] = @Deletado
+DELETE FROM [Contas a Pagar] WHERE [N Controle] = @N_Controle AND [Loja] = @Loja AND [Deletado] = @Deletado AND [Operador] = @Operador
 GO
 CREATE PROCEDURE [Contas_Pagar_Existe]
-@p1 varchar(255) = NULL,
+@Credor varchar(255) = NULL,
 @DataVcto datetime = NULL,
 @Valor decimal(18,4) = NULL,
 @Loja int = NULL
@@ -7465,21 +7608,21 @@ AS
 SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Contas_Pagar_Filtra_Grade_Numerico]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Contas_Pagar_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Contas_Pagar_Inserir_Registro_01_28]
-@p1 varchar(255) = NULL,
+@GUID varchar(255) = NULL,
 @Operador varchar(255) = NULL,
 @Emissao datetime = NULL,
 @ValidaFimSemana datetime = NULL,
@@ -7493,7 +7636,7 @@ CREATE PROCEDURE [Contas_Pagar_Inserir_Registro_01_28]
 @PlanoConta2 varchar(255) = NULL,
 @Historico varchar(255) = NULL,
 @Loja int = NULL,
-@Compra decimal(18,4) = NULL,
+@Compra bit = NULL,
 @NumeroPedido decimal(18,4) = NULL,
 @Frete decimal(18,4) = NULL,
 @CNPJ varchar(255) = NULL,
@@ -7503,22 +7646,22 @@ CREATE PROCEDURE [Contas_Pagar_Inserir_Registro_01_28]
 @Serie_NF varchar(255) = NULL,
 @Subserie_NF varchar(255) = NULL,
 @CFOP varchar(255) = NULL,
-@CalculoICMS decimal(18,4) = NULL,
-@IsentaNaoTributada decimal(18,4) = NULL,
+@Base_Calculo_ICMS decimal(18,4) = NULL,
+@Isenta_ou_nao_Tributada bit = NULL,
 @OutrasDespesas decimal(18,4) = NULL,
 @Modalidade_Frete varchar(255) = NULL,
 @Valor_ICMS decimal(18,4) = NULL,
 @N_Controle_Recebimento int = NULL
 AS
-INSERT INTO [Contas a Pagar] ([Operador], [Credor], [Valor], [N Documento], [Investimento], [Loja], [Compra], [Frete], [CNPJ], [IE], [UF], [Modelo NF], [Serie NF], [Subserie NF], [CFOP], [Modalidade Frete], [Valor ICMS], [N Controle Recebimento]) VALUES (@Operador, @Credor, @Valor, @N_Documento, @Investimento, @Loja, @Compra, @Frete, @CNPJ, @IE, @UF, @Modelo_NF, @Serie_NF, @Subserie_NF, @CFOP, @Modalidade_Frete, @Valor_ICMS, @N_Controle_Recebimento)
+INSERT INTO [Contas a Pagar] ([GUID], [Operador], [Credor], [Valor], [N Documento], [Investimento], [Loja], [Compra], [Frete], [CNPJ], [IE], [UF], [Modelo NF], [Serie NF], [Subserie NF], [CFOP], [Base Calculo ICMS], [Isenta ou nao-Tributada], [Modalidade Frete], [Valor ICMS], [N Controle Recebimento]) VALUES (@GUID, @Operador, @Credor, @Valor, @N_Documento, @Investimento, @Loja, @Compra, @Frete, @CNPJ, @IE, @UF, @Modelo_NF, @Serie_NF, @Subserie_NF, @CFOP, @Base_Calculo_ICMS, @Isenta_ou_nao_Tributada, @Modalidade_Frete, @Valor_ICMS, @N_Controle_Recebimento)
 GO
 CREATE PROCEDURE [Contas_Pagar_Pagamento]
-@p1 varchar(255) = NULL,
+@N_Controle datetime = NULL,
 @Loja int = NULL,
-@Pagamento decimal(18,4) = NULL,
+@Pagamento bit = NULL,
 @DataPgto datetime = NULL,
 @ValorPgto decimal(18,4) = NULL,
-@p6 datetime = NULL,
+@Data_Atualização datetime = NULL,
 @Operador varchar(255) = NULL,
 @Histórico1 varchar(255) = NULL,
 @ContaFinanceira decimal(18,4) = NULL,
@@ -7546,8 +7689,8 @@ AS
 SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Contas_Pagar_Update_Registro_01_28]
-@p1 varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @Data_Emissão datetime = NULL,
 @DataVcto datetime = NULL,
 @Credor varchar(255) = NULL,
@@ -7557,7 +7700,7 @@ CREATE PROCEDURE [Contas_Pagar_Update_Registro_01_28]
 @Investimento varchar(255) = NULL,
 @Código_Barras float = NULL,
 @PlanoContas1 varchar(255) = NULL,
-@PlanoContas2 varchar(255) = NULL,
+@Plano_de_Contas2 varchar(255) = NULL,
 @Historico varchar(255) = NULL,
 @NumeroControle decimal(18,4) = NULL,
 @Loja int = NULL,
@@ -7569,18 +7712,18 @@ CREATE PROCEDURE [Contas_Pagar_Update_Registro_01_28]
 @Serie_NF varchar(255) = NULL,
 @Subserie_NF varchar(255) = NULL,
 @CFOP varchar(255) = NULL,
-@BaseCalculo decimal(18,4) = NULL,
+@Base_Calculo_ICMS decimal(18,4) = NULL,
 @Isenta decimal(18,4) = NULL,
 @Outras varchar(255) = NULL,
 @Modalidade decimal(18,4) = NULL,
 @Valor_ICMS decimal(18,4) = NULL
 AS
-UPDATE [Contas a Pagar] SET [Data Emissão] = @Data_Emissão, [Credor] = @Credor, [Valor] = @Valor, [Banco] = @Banco, [N Documento] = @N_Documento, [Investimento] = @Investimento, [Frete] = @Frete, [CNPJ] = @CNPJ, [IE] = @IE, [UF] = @UF, [Modelo NF] = @Modelo_NF, [Serie NF] = @Serie_NF, [Subserie NF] = @Subserie_NF, [CFOP] = @CFOP, [Outras] = @Outras, [Valor ICMS] = @Valor_ICMS WHERE [Código Barras] = @Código_Barras AND [Loja] = @Loja
+UPDATE [Contas a Pagar] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Data Emissão] = @Data_Emissão, [Credor] = @Credor, [Valor] = @Valor, [Banco] = @Banco, [N Documento] = @N_Documento, [Investimento] = @Investimento, [Plano de Contas2] = @Plano_de_Contas2, [Frete] = @Frete, [CNPJ] = @CNPJ, [IE] = @IE, [UF] = @UF, [Modelo NF] = @Modelo_NF, [Serie NF] = @Serie_NF, [Subserie NF] = @Subserie_NF, [CFOP] = @CFOP, [Base Calculo ICMS] = @Base_Calculo_ICMS, [Outras] = @Outras, [Valor ICMS] = @Valor_ICMS WHERE [Código Barras] = @Código_Barras AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Reimpressas_Inserir]
-@p1 varchar(255) = NULL,
+@Cupom decimal(18,4) = NULL,
 @Mesa decimal(18,4) = NULL,
-@DataHora datetime = NULL,
+@Data_Hora_Reimpressão datetime = NULL,
 @Operador varchar(255) = NULL,
 @Periodo decimal(18,4) = NULL,
 @Motivo varchar(255) = NULL,
@@ -7591,7 +7734,7 @@ CREATE PROCEDURE [Contas_Reimpressas_Inserir]
 @Data_Caixa datetime = NULL,
 @LjCliente decimal(18,4) = NULL
 AS
-INSERT INTO [Contas Reimpressas] ([Código Loja], [Data Caixa]) VALUES (@Código_Loja, @Data_Caixa)
+INSERT INTO [Contas Reimpressas] ([Data/Hora Reimpressão], [Código Loja], [Data Caixa]) VALUES (@Data_Hora_Reimpressão, @Código_Loja, @Data_Caixa)
 GO
 CREATE PROCEDURE [ContasFechadasStatus]
 AS
@@ -7624,7 +7767,7 @@ AS
 SELECT * FROM [Controle Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [ControleAcessoInsert]
-@p1 varchar(255) = NULL,
+@operador decimal(18,4) = NULL,
 @guid_value varchar(255) = NULL,
 @TerminalNumero decimal(18,4) = NULL,
 @Loja int = NULL,
@@ -7643,7 +7786,7 @@ AS
 SELECT * FROM [Controle Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [CotacaodePrecos_Insert]
-@p1 varchar(255) = NULL,
+@Código_Cotação int = NULL,
 @p2 datetime = NULL,
 @GetRowCellDisplayText varchar(255) = NULL,
 @GetRowCellDisplayText2 varchar(255) = NULL,
@@ -7671,28 +7814,72 @@ CREATE PROCEDURE [CotacaodePrecos_Insert]
 @GridView23 varchar(255) = NULL,
 @GetRowCellDisplayText11 varchar(255) = NULL
 AS
-INSERT INTO [Cotação de Preços] ([Código Fornecedor1], [Código Fornecedor2], [Código Fornecedor3], [Código Fornecedor4]) VALUES (@Código_Fornecedor1, @Código_Fornecedor2, @Código_Fornecedor3, @Código_Fornecedor4)
+INSERT INTO [Cotação de Preços] ([Código Cotação], [Código Fornecedor1], [Código Fornecedor2], [Código Fornecedor3], [Código Fornecedor4]) VALUES (@Código_Cotação, @Código_Fornecedor1, @Código_Fornecedor2, @Código_Fornecedor3, @Código_Fornecedor4)
+GO
+CREATE PROCEDURE [CotacaoLojas_Insert]
+@Código_Cotação int = NULL,
+@GetRowCellDisplayText varchar(255) = NULL,
+@GetRowCellDisplayText2 varchar(255) = NULL,
+@GetRowCellDisplayText3 decimal(18,4) = NULL
+AS
+INSERT INTO [Cotação Lojas] ([Código Cotação]) VALUES (@Código_Cotação)
 GO
 CREATE PROCEDURE [CST_Carrega_Grade]
 AS
 SELECT * FROM [CST]
 GO
+CREATE PROCEDURE [CST_Deleta_Registro]
+@Código_CST int = NULL
+AS
+DELETE FROM [CST] WHERE [Código CST] = @Código_CST
+GO
 CREATE PROCEDURE [CST_Filtra_Grade]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [CST]
 GO
-CREATE PROCEDURE [CST_Seleciona_Registro]
-@Codigo varchar(255) = NULL,
-@rbCSOSN bit = NULL
+CREATE PROCEDURE [CST_Inserir_Registro]
+@Código_CST int = NULL,
+@Nome_CST varchar(255) = NULL,
+@p3 varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@CSOSN bit = NULL
 AS
-SELECT * FROM [CST]
+INSERT INTO [CST] ([Código CST], [Nome CST], [Operador]) VALUES (@Código_CST, @Nome_CST, @Operador)
+GO
+CREATE PROCEDURE [CST_Seleciona_Registro]
+@Código_CST int = NULL,
+@CSOSN bit = NULL
+AS
+SELECT * FROM [CST] WHERE (@Código_CST IS NULL OR [Código CST] = @Código_CST)
+GO
+CREATE PROCEDURE [CST_Update_Registro]
+@Código_CST int = NULL,
+@Nome_CST varchar(255) = NULL,
+@p3 varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@CSOSN bit = NULL
+AS
+UPDATE [CST] SET [Nome CST] = @Nome_CST, [Operador] = @Operador WHERE [Código CST] = @Código_CST
+GO
+CREATE PROCEDURE [Desconto_Atualiza_Infos]
+@Mesa int = NULL,
+@Operador varchar(255) = NULL,
+@Explique varchar(255) = NULL,
+@Cliente decimal(18,4) = NULL,
+@lojaCliente decimal(18,4) = NULL,
+@Valor decimal(18,4) = NULL,
+@crtTextoTP varchar(255) = NULL,
+@descontoCombo decimal(18,4) = NULL,
+@descontoFidelidade decimal(18,4) = NULL
+AS
+UPDATE [Descontos] SET [Operador] = @Operador WHERE [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Desconto_Inserir]
-@p1 varchar(255) = NULL,
+@Desconto decimal(18,4) = NULL,
 @NumeroCupom decimal(18,4) = NULL,
-@OperadorDesconto varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @Valor_Total decimal(18,4) = NULL,
 @Número_Pessoas int = NULL,
 @Telefone varchar(255) = NULL,
@@ -7715,7 +7902,7 @@ CREATE PROCEDURE [Desconto_Inserir]
 @NULL2 varchar(255) = NULL,
 @p24 bit = NULL
 AS
-INSERT INTO [Descontos] ([Valor Total], [Número Pessoas], [Período], [Mesa], [Loja], [Nº Caixa], [Setor]) VALUES (@Valor_Total, @Número_Pessoas, @Período, @Mesa, @Loja, @Nº_Caixa, @Setor)
+INSERT INTO [Descontos] ([Operador], [Valor Total], [Número Pessoas], [Período], [Mesa], [Loja], [Nº Caixa], [Setor]) VALUES (@Operador, @Valor_Total, @Número_Pessoas, @Período, @Mesa, @Loja, @Nº_Caixa, @Setor)
 GO
 CREATE PROCEDURE [Desconto_Seleciona_Infos_Conta]
 AS
@@ -7730,27 +7917,27 @@ AS
 DELETE FROM [Descontos Tipos]
 GO
 CREATE PROCEDURE [Descontos_Tipos_Filtra_Grade_Booleano]
-@p1 varchar(255) = NULL,
+@p1 bit = NULL,
 @Nullo varchar(255) = NULL
 AS
 SELECT * FROM [Descontos Tipos]
 GO
 CREATE PROCEDURE [Descontos_Tipos_Filtra_Grade_Texto_Numero]
-@p1 varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @Nullo varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL
 AS
 SELECT * FROM [Descontos Tipos]
 GO
 CREATE PROCEDURE [Descontos_Tipos_Inserir]
-@p1 varchar(255) = NULL,
+@Nome_Desconto varchar(255) = NULL,
 @Valor_Desconto decimal(18,4) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @Reais varchar(255) = NULL,
-@ChkTodosSubgrupos bit = NULL,
+@Todos_Subgrupos bit = NULL,
 @Código_Validador int = NULL
 AS
-INSERT INTO [Descontos Tipos] ([Valor Desconto], [Reais], [Código Validador]) VALUES (@Valor_Desconto, @Reais, @Código_Validador)
+INSERT INTO [Descontos Tipos] ([Nome Desconto], [Valor Desconto], [Operador], [Reais], [Todos Subgrupos], [Código Validador]) VALUES (@Nome_Desconto, @Valor_Desconto, @Operador, @Reais, @Todos_Subgrupos, @Código_Validador)
 GO
 CREATE PROCEDURE [Descontos_Tipos_Seleciona_Registro]
 AS
@@ -7761,19 +7948,25 @@ AS
 SELECT * FROM [Descontos Tipos]
 GO
 CREATE PROCEDURE [Descontos_Tipos_Update]
-@p1 varchar(255) = NULL,
+@Codigo decimal(18,4) = NULL,
 @Nome_Desconto varchar(255) = NULL,
 @Valor_Desconto decimal(18,4) = NULL,
 @p4 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @Reais varchar(255) = NULL,
-@ChkTodosSubgrupos bit = NULL,
+@Todos_Subgrupos bit = NULL,
 @Código_Validador int = NULL
 AS
-UPDATE [Descontos Tipos] SET [Nome Desconto] = @Nome_Desconto, [Valor Desconto] = @Valor_Desconto, [Reais] = @Reais WHERE [Código Validador] = @Código_Validador
+UPDATE [Descontos Tipos] SET [Nome Desconto] = @Nome_Desconto, [Valor Desconto] = @Valor_Desconto, [Operador] = @Operador, [Reais] = @Reais, [Todos Subgrupos] = @Todos_Subgrupos WHERE [Código Validador] = @Código_Validador
+GO
+CREATE PROCEDURE [Desperdicio_Inserir_Registro]
+@CodigoProduto int = NULL,
+@quantidadeBaixar varchar(255) = NULL
+AS
+INSERT INTO [Desperdicio] ([CodigoProduto]) VALUES (@CodigoProduto)
 GO
 CREATE PROCEDURE [Diferencas_Caixa_Inserir]
-@p1 varchar(255) = NULL,
+@Data_Caixa datetime = NULL,
 @Nº_Caixa int = NULL,
 @Loja int = NULL,
 @Nº_Fechamento int = NULL,
@@ -7782,19 +7975,31 @@ CREATE PROCEDURE [Diferencas_Caixa_Inserir]
 @Diferença decimal(18,4) = NULL,
 @Período varchar(255) = NULL
 AS
-INSERT INTO [Diferenças de Caixa] ([Nº Caixa], [Loja], [Nº Fechamento], [Operador], [Tipo Pagamento], [Diferença], [Período]) VALUES (@Nº_Caixa, @Loja, @Nº_Fechamento, @Operador, @Tipo_Pagamento, @Diferença, @Período)
+INSERT INTO [Diferenças de Caixa] ([Data Caixa], [Nº Caixa], [Loja], [Nº Fechamento], [Operador], [Tipo Pagamento], [Diferença], [Período]) VALUES (@Data_Caixa, @Nº_Caixa, @Loja, @Nº_Fechamento, @Operador, @Tipo_Pagamento, @Diferença, @Período)
 GO
 CREATE PROCEDURE [Divide_Cupom_Cancela]
 AS
 SELECT * FROM [Divide Cupom]
 GO
+CREATE PROCEDURE [Divide_Cupom_CPF_CNPJ_Deleta]
+@Mesa int = NULL,
+@CPFCNPJ varchar(255) = NULL
+AS
+DELETE FROM [Divide Cupom CPF CNPJ] WHERE [Mesa] = @Mesa
+GO
+CREATE PROCEDURE [Divide_Cupom_CPF_CNPJ_Insert]
+@Mesa int = NULL,
+@CPFCNPJ varchar(255) = NULL
+AS
+INSERT INTO [Divide Cupom CPF CNPJ] ([Mesa]) VALUES (@Mesa)
+GO
 CREATE PROCEDURE [Divide_Cupom_Insert]
-@p1 varchar(255) = NULL,
+@Mesa int = NULL,
 @Código_Pagamento int = NULL,
 @Valor decimal(18,4) = NULL,
 @Cartão decimal(18,4) = NULL,
 @Encerrado bit = NULL,
-@CartaoTipo varchar(255) = NULL,
+@Tipo_Cartão int = NULL,
 @Codigo decimal(18,4) = NULL,
 @Desconto decimal(18,4) = NULL,
 @GuidVenda varchar(255) = NULL,
@@ -7802,23 +8007,35 @@ CREATE PROCEDURE [Divide_Cupom_Insert]
 @NsuTef varchar(255) = NULL,
 @totalConta decimal(18,4) = NULL
 AS
-INSERT INTO [Divide Cupom] ([Código Pagamento], [Valor], [Cartão], [Encerrado], [Desconto], [GuidVenda], [NsuTef]) VALUES (@Código_Pagamento, @Valor, @Cartão, @Encerrado, @Desconto, @GuidVenda, @NsuTef)
+INSERT INTO [Divide Cupom] ([Mesa], [Código Pagamento], [Valor], [Cartão], [Encerrado], [Tipo Cartão], [Desconto], [GuidVenda], [NsuTef]) VALUES (@Mesa, @Código_Pagamento, @Valor, @Cartão, @Encerrado, @Tipo_Cartão, @Desconto, @GuidVenda, @NsuTef)
+GO
+CREATE PROCEDURE [Divide_Cupom_NFD_Deleta]
+@Mesa int = NULL,
+@NFD varchar(255) = NULL
+AS
+DELETE FROM [Divide Cupom] WHERE [Mesa] = @Mesa
+GO
+CREATE PROCEDURE [Divide_Cupom_NFD_Insert]
+@Mesa int = NULL,
+@NFD varchar(255) = NULL
+AS
+INSERT INTO [Divide Cupom] ([Mesa]) VALUES (@Mesa)
 GO
 CREATE PROCEDURE [Divide_Cupom_Update_Encerrado]
-@p1 varchar(255) = NULL,
+@Mesa int = NULL,
 @Contador int = NULL,
 @Encerrado bit = NULL,
 @COO int = NULL
 AS
-UPDATE [Divide Cupom] SET [Encerrado] = @Encerrado, [COO] = @COO WHERE [Contador] = @Contador
+UPDATE [Divide Cupom] SET [Encerrado] = @Encerrado, [COO] = @COO WHERE [Mesa] = @Mesa AND [Contador] = @Contador
 GO
 CREATE PROCEDURE [ECF_Log_Insert]
-@p1 varchar(255) = NULL,
+@Nº_Serie_ECF varchar(255) = NULL,
 @CCF int = NULL,
 @coo int = NULL,
 @hrEmissao datetime = NULL,
 @SUBTOTAL_DOCUMENTO decimal(18,4) = NULL,
-@SubtotalDesconto decimal(18,4) = NULL,
+@DESCONTO_SUBTOTAL decimal(18,4) = NULL,
 @TipoDesconto varchar(255) = NULL,
 @Acrescimo_Subtotal decimal(18,4) = NULL,
 @TipoAcrescimo varchar(255) = NULL,
@@ -7829,7 +8046,7 @@ CREATE PROCEDURE [ECF_Log_Insert]
 @NomeAdquirente varchar(255) = NULL,
 @CPF_CNPJ varchar(255) = NULL,
 @p16 decimal(18,4) = NULL,
-@cupom_fiscal decimal(18,4) = NULL,
+@cupom_fiscal bit = NULL,
 @ConfigDiaECF datetime = NULL,
 @arzCaixa decimal(18,4) = NULL,
 @arzLoja decimal(18,4) = NULL,
@@ -7839,7 +8056,7 @@ CREATE PROCEDURE [ECF_Log_Insert]
 @CDC decimal(18,4) = NULL,
 @SimboloReferente varchar(255) = NULL,
 @Booleano bit = NULL,
-@Suprimento decimal(18,4) = NULL,
+@Suprimento bit = NULL,
 @Dinheiro decimal(18,4) = NULL,
 @Cheque decimal(18,4) = NULL,
 @Cartao decimal(18,4) = NULL,
@@ -7857,8 +8074,8 @@ CREATE PROCEDURE [ECF_Log_Insert]
 @DataCaixa datetime = NULL,
 @Periodo decimal(18,4) = NULL,
 @num_cupom varchar(255) = NULL,
+@Num_Serie_NF decimal(18,4) = NULL,
 @Nun_Serie_nf decimal(18,4) = NULL,
-@Nun_Serie_nf2 decimal(18,4) = NULL,
 @Nat_Op varchar(255) = NULL,
 @GeraMD5AnexoIII varchar(255) = NULL,
 @TIPO_EMISSAO datetime = NULL,
@@ -7866,7 +8083,7 @@ CREATE PROCEDURE [ECF_Log_Insert]
 @Booleano6 bit = NULL,
 @TotalDocumento decimal(18,4) = NULL
 AS
-INSERT INTO [ECF Log] ([CCF], [coo], [SUBTOTAL DOCUMENTO], [Acrescimo Subtotal], [Total Documento], [Cancelado], [Cancelamento Acrescimo], [CPF/CNPJ], [cupom fiscal], [Suprimento], [chave_nfe], [num_cupom], [TIPO EMISSAO]) VALUES (@CCF, @coo, @SUBTOTAL_DOCUMENTO, @Acrescimo_Subtotal, @Total_Documento, @Cancelado, @Cancelamento_Acrescimo, @CPF_CNPJ, @cupom_fiscal, @Suprimento, @chave_nfe, @num_cupom, @TIPO_EMISSAO)
+INSERT INTO [ECF Log] ([Nº Serie ECF], [CCF], [coo], [SUBTOTAL DOCUMENTO], [DESCONTO SUBTOTAL], [Acrescimo Subtotal], [Total Documento], [Cancelado], [Cancelamento Acrescimo], [CPF/CNPJ], [cupom fiscal], [Suprimento], [chave_nfe], [num_cupom], [Num_Serie_NF], [TIPO EMISSAO]) VALUES (@Nº_Serie_ECF, @CCF, @coo, @SUBTOTAL_DOCUMENTO, @DESCONTO_SUBTOTAL, @Acrescimo_Subtotal, @Total_Documento, @Cancelado, @Cancelamento_Acrescimo, @CPF_CNPJ, @cupom_fiscal, @Suprimento, @chave_nfe, @num_cupom, @Num_Serie_NF, @TIPO_EMISSAO)
 GO
 CREATE PROCEDURE [ECF_Log_Item_Insert]
 @Nº_Serie_ECF_1 varchar(255) = NULL,
@@ -7933,16 +8150,28 @@ CREATE PROCEDURE [ECF_Log_Item_Insert]
 @MovimentaEstoque bit = NULL,
 @GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [ECF Log] ([Nº Serie ECF], [Nº ECF], [coo], [CCF], [Numero Item], [ITEM], [Nome Item], [Quantidade], [Unidade], [Valor Unitario], [Desconto], [Acrescimo], [Valor Liquido], [Tributo], [Cancelado], [Quantidade Cancelada], [Valor Cancelado], [Cancelamento Acrescimo], [Decimal Quantidade], [Decimal Valor], [DATA MOVIMENTO], [Data Hora Venda], [nº caixa], [Nº Loja], [cupom fiscal], [PED], [cnfm], [CFOP], [CST], [nf-e], [ValorPIS], [BaseCalculoPIS], [CST PIS], [PIS TIPO CALCULO], [PIS VALOR], [PIS PERCENTUAL], [TIPO ITEM], [CST COFINS], [COFINS TIPO CALCULO], [COFINS VALOR], [COFINS PERCENTUAL], [TIPO EMISSAO], [CSOSN], [BC_ICMSST_Entrada], [Valor_ICMSST_Entrada], [Cod_Fornecedor_ST], [NF_Fornec_ST], [Serie_NF_ST], [Gravar em Moviment], [GuidNfe], [Frete], [Seguro], [Aliquota], [BaseCalculoICMS], [BaseCalculoFinalICMS], [ValorICMS], [PER REDUCAO BC ICMS], [AliquotaCredito], [CreditoICMS], [BaseCalcCOFINS], [ValorCOFINS], [MovimentaEstoque], [GuidVenda]) VALUES (@Nº_Serie_ECF_1, @Nº_ECF_2, @COO_3, @CCF_4, @Numero_Item_5, @Código_Item_6, @Nome_Item_7, @Quantidade_8, @Unidade_9, @Valor_Unitario_10, @Desconto_11, @Acrescimo_12, @Valor_Liquido_13, @Tributo_15, @Cancelado_16, @Quantidade_Cancelada_17, @Valor_Cancelado_18, @Cancelamento_Acrescimo_19, @Decimal_Quantidade_20, @Decimal_Valor_21, @Data_Movimento_22, @Data_Hora_Venda_23, @Nº_Caixa_24, @Nº_Loja_25, @Cupom_Fiscal_26, @PED_27, @CNFM_28, @CFOP_29, @CST_30, @NFe_31, @ValorPIS, @BaseCalculoPIS, @CST_PIS_32, @PIS_TIPO_CALCULO_33, @PIS_VALOR_34, @PIS_PERCENTUAL_35, @TIPO_ITEM_36, @CST_COFINS_37, @COFINS_TIPO_CALCULO_38, @COFINS_VALOR_39, @COFINS_PERCENTUAL_40, @TIPO_EMISSAO_42, @CSOSN, @BC_ICMSST_Entrada, @Valor_ICMSST_Entrada, @Cod_Fornecedor_ST, @NF_Fornec_ST, @Serie_NF_ST, @Gravar_em_Moviment_49, @GuidNfe, @Frete, @Seguro, @Aliquota_14, @BaseCalculoICMS, @BaseCalculoFinalICMS, @ValorICMS, @PER_REDUCAO_BC_ICMS_41, @AliquotaCredito, @CreditoICMS, @BaseCalcCOFINS, @ValorCOFINS, @MovimentaEstoque, @GuidVenda)
+INSERT INTO [ECF Log] ([Nº Serie ECF], [Nº ECF], [coo], [CCF], [Numero Item], [ITEM], [Nome Item], [Quantidade], [Unidade], [Valor Unitario], [Desconto], [Acrescimo], [Valor Liquido], [Tributo], [Cancelado], [Quantidade Cancelada], [Valor Cancelado], [Cancelamento Acrescimo], [Decimal Quantidade], [Decimal Valor], [DATA MOVIMENTO], [Data Hora Venda], [nº caixa], [Nº Loja], [cupom fiscal], [PED], [cnfm], [CFOP], [CST], [nf-e], [ValorPIS], [BaseCalculoPIS], [CST PIS], [BaseCalculoPIS], [ValorPIS], [PIS PERCENTUAL], [TIPO ITEM], [CST COFINS], [COFINS TIPO CALCULO], [COFINS VALOR], [COFINS PERCENTUAL], [TIPO EMISSAO], [CSOSN], [BC_ICMSST_Entrada], [BC_ICMSST_Entrada], [Cod_Fornecedor_ST], [NF_Fornec_ST], [Num_Serie_NF], [Gravar em Moviment], [GuidNfe], [Frete], [Seguro], [Aliquota], [BaseCalculoFinalICMS], [BaseCalculoFinalICMS], [ValorICMS], [PER REDUCAO BC ICMS], [AliquotaCredito], [CreditoICMS], [BaseCalcCOFINS], [COFINS VALOR], [MovimentaEstoque], [GuidVenda]) VALUES (@Nº_Serie_ECF_1, @Nº_ECF_2, @COO_3, @CCF_4, @Numero_Item_5, @Código_Item_6, @Nome_Item_7, @Quantidade_8, @Unidade_9, @Valor_Unitario_10, @Desconto_11, @Acrescimo_12, @Valor_Liquido_13, @Tributo_15, @Cancelado_16, @Quantidade_Cancelada_17, @Valor_Cancelado_18, @Cancelamento_Acrescimo_19, @Decimal_Quantidade_20, @Decimal_Valor_21, @Data_Movimento_22, @Data_Hora_Venda_23, @Nº_Caixa_24, @Nº_Loja_25, @Cupom_Fiscal_26, @PED_27, @CNFM_28, @CFOP_29, @CST_30, @NFe_31, @ValorPIS, @BaseCalculoPIS, @CST_PIS_32, @PIS_TIPO_CALCULO_33, @PIS_VALOR_34, @PIS_PERCENTUAL_35, @TIPO_ITEM_36, @CST_COFINS_37, @COFINS_TIPO_CALCULO_38, @COFINS_VALOR_39, @COFINS_PERCENTUAL_40, @TIPO_EMISSAO_42, @CSOSN, @BC_ICMSST_Entrada, @Valor_ICMSST_Entrada, @Cod_Fornecedor_ST, @NF_Fornec_ST, @Serie_NF_ST, @Gravar_em_Moviment_49, @GuidNfe, @Frete, @Seguro, @Aliquota_14, @BaseCalculoICMS, @BaseCalculoFinalICMS, @ValorICMS, @PER_REDUCAO_BC_ICMS_41, @AliquotaCredito, @CreditoICMS, @BaseCalcCOFINS, @ValorCOFINS, @MovimentaEstoque, @GuidVenda)
 GO
 CREATE PROCEDURE [ECF_Log_Item_Update]
-@p1 varchar(255) = NULL,
+@Nº_Serie_ECF varchar(255) = NULL,
 @NumeroECF decimal(18,4) = NULL,
 @coo int = NULL,
 @Numero_Item int = NULL,
 @Cancelado varchar(255) = NULL
 AS
-UPDATE [ECF Log] SET [coo] = @coo, [Cancelado] = @Cancelado WHERE [Numero Item] = @Numero_Item
+UPDATE [ECF Log] SET [coo] = @coo, [Cancelado] = @Cancelado WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [Numero Item] = @Numero_Item
+GO
+CREATE PROCEDURE [ECF_Log_Update]
+@Nº_Serie_ECF varchar(255) = NULL,
+@NumeroECF decimal(18,4) = NULL,
+@coo int = NULL,
+@Cancelado varchar(255) = NULL,
+@cnfm bit = NULL,
+@PED bit = NULL,
+@NFCe bit = NULL,
+@SAT bit = NULL
+AS
+UPDATE [ECF Log] SET [coo] = @coo, [Cancelado] = @Cancelado, [cnfm] = @cnfm, [PED] = @PED, [NFCe] = @NFCe WHERE [Nº Serie ECF] = @Nº_Serie_ECF
 GO
 CREATE PROCEDURE [ECFs_em_Uso_Delete]
 @Nome_Caixa varchar(255) = NULL
@@ -7960,13 +8189,13 @@ CREATE PROCEDURE [ECFs_Insert]
 @ConfigCNPJ varchar(255) = NULL,
 @modelo_ecf varchar(255) = NULL,
 @marca_ecf varchar(255) = NULL,
-@TipoFisicoEcf varchar(255) = NULL,
+@tipo_ecf int = NULL,
 @VersaoSBEcf varchar(255) = NULL,
-@DataHoraSWBasico datetime = NULL,
+@Data_Hora_Estoque datetime = NULL,
 @ConfigIE varchar(255) = NULL,
 @cnieeEcf varchar(255) = NULL
 AS
-INSERT INTO [ECFs] ([Numero ECF], [SERIE ECF], [modelo ecf], [marca ecf]) VALUES (@Numero_ECF, @SERIE_ECF, @modelo_ecf, @marca_ecf)
+INSERT INTO [ECFs] ([Numero ECF], [SERIE ECF], [modelo ecf], [marca ecf], [tipo ecf], [Data/Hora Estoque]) VALUES (@Numero_ECF, @SERIE_ECF, @modelo_ecf, @marca_ecf, @tipo_ecf, @Data_Hora_Estoque)
 GO
 CREATE PROCEDURE [ECFs_Update]
 @Numero_ECF int = NULL,
@@ -7975,11 +8204,11 @@ CREATE PROCEDURE [ECFs_Update]
 @ConfigCNPJ varchar(255) = NULL,
 @modelo_ecf varchar(255) = NULL,
 @marca_ecf varchar(255) = NULL,
-@TipoFisicoEcf varchar(255) = NULL,
+@tipo_ecf int = NULL,
 @VersaoSBEcf varchar(255) = NULL,
-@DataHoraSWBasico datetime = NULL
+@Data_Hora_Estoque datetime = NULL
 AS
-UPDATE [ECFs] SET [SERIE ECF] = @SERIE_ECF, [modelo ecf] = @modelo_ecf, [marca ecf] = @marca_ecf WHERE [Numero ECF] = @Numero_ECF
+UPDATE [ECFs] SET [SERIE ECF] = @SERIE_ECF, [modelo ecf] = @modelo_ecf, [marca ecf] = @marca_ecf, [tipo ecf] = @tipo_ecf, [Data/Hora Estoque] = @Data_Hora_Estoque WHERE [Numero ECF] = @Numero_ECF
 GO
 CREATE PROCEDURE [Entrega_Consulta_Status_PedidoOnline]
 @CodigoIntegracao int = NULL,
@@ -8001,11 +8230,11 @@ AS
 INSERT INTO [Entrega Pagamento] ([Nº Pedido], [Forma de Pagamento], [Valor], [Codigo]) VALUES (@Nº_Pedido_1, @Forma_de_Pagamento_2, @Valor_3, @Codigo_4)
 GO
 CREATE PROCEDURE [Estoque_Atualizar_Item_Composto]
-@p1 varchar(255) = NULL,
+@CodigoProduto int = NULL,
 @Quantidade decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-UPDATE [Estoque] SET [Quantidade] = @Quantidade WHERE [Loja] = @Loja
+UPDATE [Estoque] SET [Quantidade] = @Quantidade WHERE [CodigoProduto] = @CodigoProduto AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Aumenta_Estoque]
 AS
@@ -8016,39 +8245,39 @@ AS
 SELECT * FROM [Estoque Auxiliar]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Deleta_Produto]
-@p1 varchar(255) = NULL,
+@Código_Produto float = NULL,
 @GetRowCellDisplayText varchar(255) = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Estoque Auxiliar] WHERE [Loja] = @Loja
+DELETE FROM [Estoque Auxiliar] WHERE [Código Produto] = @Código_Produto AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Delete_Registro]
-@p1 varchar(255) = NULL,
+@Código_Estoque decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Estoque Auxiliar] WHERE [Loja] = @Loja
+DELETE FROM [Estoque Auxiliar] WHERE [Código Estoque] = @Código_Estoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Filtra_Grade_Numero]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Estoque Auxiliar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Estoque Auxiliar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Inserir_Registro]
-@p1 varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @Nome_Estoque varchar(255) = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Estoque Auxiliar] ([Nome Estoque], [Loja]) VALUES (@Nome_Estoque, @Loja)
+INSERT INTO [Estoque Auxiliar] ([Data Atualização], [Operador], [Nome Estoque], [Loja]) VALUES (@Data_Atualização, @Operador, @Nome_Estoque, @Loja)
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Seleciona_Registro]
 @Código int = NULL,
@@ -8058,16 +8287,16 @@ AS
 SELECT * FROM [Estoque Auxiliar] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Update_Registro]
-@p1 varchar(255) = NULL,
+@Código_Estoque decimal(18,4) = NULL,
 @Loja int = NULL,
-@p3 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @Nome_Estoque varchar(255) = NULL
 AS
-UPDATE [Estoque Auxiliar] SET [Nome Estoque] = @Nome_Estoque WHERE [Loja] = @Loja
+UPDATE [Estoque Auxiliar] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Nome Estoque] = @Nome_Estoque WHERE [Código Estoque] = @Código_Estoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Baixa_Estoque]
-@p1 varchar(255) = NULL,
+@COD_PROD varchar(255) = NULL,
 @p2 decimal(18,4) = NULL,
 @Loja int = NULL
 AS
@@ -8081,7 +8310,7 @@ AS
 SELECT * FROM [Estoque]
 GO
 CREATE PROCEDURE [Estoque_Inserir_Registro_01_30]
-@p1 varchar(255) = NULL,
+@Código int = NULL,
 @Produto varchar(255) = NULL,
 @Operador varchar(255) = NULL,
 @QtdeEstoque decimal(18,4) = NULL,
@@ -8090,7 +8319,7 @@ CREATE PROCEDURE [Estoque_Inserir_Registro_01_30]
 @Grupo varchar(255) = NULL,
 @Subgrupo varchar(255) = NULL,
 @Composto bit = NULL,
-@NaoExibirCardapio bit = NULL,
+@Não_exibir_no_cardápio bit = NULL,
 @Preço_Venda decimal(18,4) = NULL,
 @Preço_Compra decimal(18,4) = NULL,
 @Fornecedor varchar(255) = NULL,
@@ -8099,7 +8328,7 @@ CREATE PROCEDURE [Estoque_Inserir_Registro_01_30]
 @Unidade_Compra varchar(255) = NULL,
 @Tecla_Terminal varchar(255) = NULL,
 @Pesável bit = NULL,
-@Processado decimal(18,4) = NULL,
+@Processado bit = NULL,
 @Imposto decimal(18,4) = NULL,
 @Código_Referência varchar(255) = NULL,
 @Auditoria bit = NULL,
@@ -8117,7 +8346,7 @@ CREATE PROCEDURE [Estoque_Inserir_Registro_01_30]
 @Descrição_Produto varchar(255) = NULL,
 @Margem_Lucro decimal(18,4) = NULL,
 @Texto_Fiscal varchar(255) = NULL,
-@TextoBotao varchar(255) = NULL,
+@Texto_Botão_Touch varchar(255) = NULL,
 @Permitir_Venda_Fracionada bit = NULL,
 @Boqueta bit = NULL,
 @Ticket1a1 bit = NULL,
@@ -8131,58 +8360,58 @@ CREATE PROCEDURE [Estoque_Inserir_Registro_01_30]
 @CSOSN_Entrada bit = NULL,
 @IPI decimal(18,4) = NULL,
 @Redução_ICMS decimal(18,4) = NULL,
-@Exige_Observação decimal(18,4) = NULL,
+@Exige_Observação bit = NULL,
 @Tributo_Compra varchar(255) = NULL,
-@TempoEntregaAdicional decimal(18,4) = NULL,
-@NaoEstoqueOnLine bit = NULL,
-@InventarioFechamento bit = NULL,
+@Tempo_Adicional_Entrega int = NULL,
+@Estoque_OnLine bit = NULL,
+@Inventario_no_Fechamento bit = NULL,
 @Digitot bit = NULL,
 @Medidor_Fluxo_Digitot varchar(255) = NULL,
-@ChoppControl bit = NULL,
+@Integracao_Chopp_Control bit = NULL,
 @ProdutoHappyHour varchar(255) = NULL,
-@AbateHappyHour bit = NULL,
+@Abate_Produto_Happy_Hour bit = NULL,
 @Codigo_Happy_Hour int = NULL,
-@Menor_de_Idade decimal(18,4) = NULL,
-@TextoBtPocket varchar(255) = NULL,
+@Menor_de_Idade bit = NULL,
+@Texto_Botao_Pocket varchar(255) = NULL,
 @PontoDeTroca decimal(18,4) = NULL,
 @Bloquear_Preço decimal(18,4) = NULL,
-@AtualizacaoPrecoData datetime = NULL,
+@Atualizacao_Preço datetime = NULL,
 @Novo_Preço decimal(18,4) = NULL,
 @IAT varchar(255) = NULL,
 @IPPT varchar(255) = NULL,
-@AtualizacaoNaoExibirnoCardapioData datetime = NULL,
-@AtualizacaoNaoExibirCardapio bit = NULL,
+@Data_Atualização_não_Exibir_no_Cardápio datetime = NULL,
+@Atualização_não_Exibir_no_Cardápio bit = NULL,
 @Periodicidade_Inventario varchar(255) = NULL,
 @Ordem_Touch int = NULL,
 @MaisVendido bit = NULL,
-@OrdemMaisVendido decimal(18,4) = NULL,
+@Ordem_Mais_Vendidos int = NULL,
 @Plano1 varchar(255) = NULL,
 @Plano2 varchar(255) = NULL,
 @ImprimeScreen bit = NULL,
 @Código_Fornecedor int = NULL,
 @Nao_Vendavel bit = NULL,
-@Promo_Habilitado decimal(18,4) = NULL,
+@Promo_Habilitado bit = NULL,
 @Promo_Data_Inicio datetime = NULL,
 @Promo_Data_Fim datetime = NULL,
 @Promo_Hora_Inicio varchar(255) = NULL,
 @Promo_Hora_Fim varchar(255) = NULL,
-@Promo_Domingo decimal(18,4) = NULL,
-@Promo_Segunda decimal(18,4) = NULL,
-@Promo_Terça decimal(18,4) = NULL,
-@Promo_Quarta decimal(18,4) = NULL,
-@Promo_Quinta decimal(18,4) = NULL,
-@Promo_Sexta decimal(18,4) = NULL,
-@Promo_Sabado decimal(18,4) = NULL,
+@Promo_Domingo bit = NULL,
+@Promo_Segunda bit = NULL,
+@Promo_Terça bit = NULL,
+@Promo_Quarta bit = NULL,
+@Promo_Quinta bit = NULL,
+@Promo_Sexta bit = NULL,
+@Promo_Sabado bit = NULL,
 @Promo_Preço decimal(18,4) = NULL,
 @Promo_Percentual decimal(18,4) = NULL,
-@VenderEmPromo bit = NULL,
-@ExibeOsAdicional bit = NULL,
-@AdicionalEmCascata bit = NULL,
-@ApenasUmAdicional bit = NULL,
+@Vender_Apenas_em_Promo bit = NULL,
+@Exibe_Adicional bit = NULL,
+@Exibe_Adicional_em_Cascata bit = NULL,
+@Um_Adicional bit = NULL,
 @Nao_Vender_Adicional bit = NULL,
 @Quantidade_Maxima_Adicionais decimal(18,4) = NULL,
 @COD_NCM int = NULL,
-@Contabilizar_Ticket_medio decimal(18,4) = NULL,
+@Contabilizar_Ticket_medio bit = NULL,
 @linha_wisr varchar(255) = NULL,
 @PIS decimal(18,4) = NULL,
 @COFINS decimal(18,4) = NULL,
@@ -8196,7 +8425,7 @@ CREATE PROCEDURE [Estoque_Inserir_Registro_01_30]
 @CST_COFINS varchar(255) = NULL,
 @RedBaseICMS decimal(18,4) = NULL,
 @CFOP_Entrada varchar(255) = NULL,
-@CST_CSOSN varchar(255) = NULL,
+@CST_CSOSN_Venda decimal(18,4) = NULL,
 @CSOSN bit = NULL,
 @AliquotaPISValorEntrada decimal(18,4) = NULL,
 @AliquotaPISPerEntrada decimal(18,4) = NULL,
@@ -8209,15 +8438,15 @@ CREATE PROCEDURE [Estoque_Inserir_Registro_01_30]
 @PermitirIdentificacao bit = NULL,
 @ExibirComoAdicional bit = NULL,
 @CodigoExportacao int = NULL,
-@CodigoBarras bit = NULL,
+@UtilizaCodigoBarras bit = NULL,
 @ExibirComoHappyHour bit = NULL,
 @CodigoNaturezaReceita int = NULL,
-@codigoServicoAbrasf varchar(255) = NULL,
+@CodServicoAbrasf decimal(18,4) = NULL,
 @ExigibilidadeISS varchar(255) = NULL,
-@incentivoFiscal bit = NULL,
+@IndicadorIncentivoFiscal bit = NULL,
 @NaturezaOperacaoISSQN varchar(255) = NULL
 AS
-INSERT INTO [Estoque] ([Produto], [Operador], [Grupo], [Subgrupo], [Preço Venda], [Preço Compra], [Fornecedor], [Local Impressão], [Unidade Compra], [Tecla Terminal], [Pesável], [Processado], [Imposto], [Código Referência], [Auditoria], [Cobrar Serviço], [Cobrar Consumação], [Tributo], [setor], [Validade1], [Validade2], [Receita], [Loja], [Descrição Produto], [Margem Lucro], [Texto Fiscal], [Permitir Venda Fracionada], [Complemento], [Desconto Automatico], [CFOP], [CST], [CSOSN_Entrada], [IPI], [Redução ICMS], [Exige Observação], [Tributo Compra], [Medidor Fluxo Digitot], [ProdutoHappyHour], [Codigo Happy Hour], [Menor de Idade], [Bloquear Preço], [Novo Preço], [IAT], [IPPT], [Periodicidade Inventario], [Ordem Touch], [Código Fornecedor], [Nao Vendavel], [Promo Habilitado], [Promo Data Inicio], [Promo Data Fim], [Promo Hora Inicio], [Promo Hora Fim], [Promo Domingo], [Promo Segunda], [Promo Terça], [Promo Quarta], [Promo Quinta], [Promo Sexta], [Promo Sabado], [Promo Preço], [Promo Percentual], [Nao Vender Adicional], [Quantidade Maxima Adicionais], [COD_NCM], [Contabilizar_Ticket_medio], [linha_wisr], [PIS], [COFINS], [Quantidade Minima Adicionais], [TIPO_ITEM], [PIS_Tipo_Calculo], [CST_PIS], [COFINS_TIPO_CALCULO], [CST_COFINS], [CSOSN], [PIS_Tipo_Calculo_Entrada], [CST_PIS_Entrada], [COFINS_Tipo_Calculo_Entrada], [CST_COFINS_Entrada], [ExibirComoAdicional], [CodigoExportacao], [ExibirComoHappyHour], [CodigoNaturezaReceita], [ExigibilidadeISS], [NaturezaOperacaoISSQN]) VALUES (@Produto, @Operador, @Grupo, @Subgrupo, @Preço_Venda, @Preço_Compra, @Fornecedor, @Local_Impressão, @Unidade_Compra, @Tecla_Terminal, @Pesável, @Processado, @Imposto, @Código_Referência, @Auditoria, @Cobrar_Serviço, @Cobrar_Consumação, @Tributo, @setor, @Validade1, @Validade2, @Receita, @Loja, @Descrição_Produto, @Margem_Lucro, @Texto_Fiscal, @Permitir_Venda_Fracionada, @Complemento, @Desconto_Automatico, @CFOP, @CST, @CSOSN_Entrada, @IPI, @Redução_ICMS, @Exige_Observação, @Tributo_Compra, @Medidor_Fluxo_Digitot, @ProdutoHappyHour, @Codigo_Happy_Hour, @Menor_de_Idade, @Bloquear_Preço, @Novo_Preço, @IAT, @IPPT, @Periodicidade_Inventario, @Ordem_Touch, @Código_Fornecedor, @Nao_Vendavel, @Promo_Habilitado, @Promo_Data_Inicio, @Promo_Data_Fim, @Promo_Hora_Inicio, @Promo_Hora_Fim, @Promo_Domingo, @Promo_Segunda, @Promo_Terça, @Promo_Quarta, @Promo_Quinta, @Promo_Sexta, @Promo_Sabado, @Promo_Preço, @Promo_Percentual, @Nao_Vender_Adicional, @Quantidade_Maxima_Adicionais, @COD_NCM, @Contabilizar_Ticket_medio, @linha_wisr, @PIS, @COFINS, @Quantidade_Minima_Adicionais, @TIPO_ITEM, @PIS_Tipo_Calculo, @CST_PIS, @COFINS_TIPO_CALCULO, @CST_COFINS, @CSOSN, @PIS_Tipo_Calculo_Entrada, @CST_PIS_Entrada, @COFINS_Tipo_Calculo_Entrada, @CST_COFINS_Entrada, @ExibirComoAdicional, @CodigoExportacao, @ExibirComoHappyHour, @CodigoNaturezaReceita, @ExigibilidadeISS, @NaturezaOperacaoISSQN)
+INSERT INTO [Estoque] ([Código], [Produto], [Operador], [Grupo], [Subgrupo], [Não exibir no cardápio], [Preço Venda], [Preço Compra], [Fornecedor], [Local Impressão], [Unidade Compra], [Tecla Terminal], [Pesável], [Processado], [Imposto], [Código Referência], [Auditoria], [Cobrar Serviço], [Cobrar Consumação], [Tributo], [setor], [Validade1], [Validade2], [Receita], [Loja], [Descrição Produto], [Margem Lucro], [Texto Fiscal], [Texto Botão Touch], [Permitir Venda Fracionada], [Complemento], [Desconto Automatico], [CFOP], [CST], [CSOSN_Entrada], [IPI], [Redução ICMS], [Exige Observação], [Tributo Compra], [Tempo Adicional Entrega], [Estoque OnLine], [Inventario no Fechamento], [Medidor Fluxo Digitot], [Integracao Chopp Control], [ProdutoHappyHour], [Abate Produto Happy Hour], [Codigo Happy Hour], [Menor de Idade], [Texto Botao Pocket], [Bloquear Preço], [Atualizacao Preço], [Novo Preço], [IAT], [IPPT], [Data Atualização não Exibir no Cardápio], [Atualização não Exibir no Cardápio], [Periodicidade Inventario], [Ordem Touch], [Ordem Mais Vendidos], [Código Fornecedor], [Nao Vendavel], [Promo Habilitado], [Promo Data Inicio], [Promo Data Fim], [Promo Hora Inicio], [Promo Hora Fim], [Promo Domingo], [Promo Segunda], [Promo Terça], [Promo Quarta], [Promo Quinta], [Promo Sexta], [Promo Sabado], [Promo Preço], [Promo Percentual], [Vender Apenas em Promo], [Exibe Adicional], [Exibe Adicional em Cascata], [Um Adicional], [Nao Vender Adicional], [Quantidade Maxima Adicionais], [COD_NCM], [Contabilizar_Ticket_medio], [linha_wisr], [PIS], [COFINS], [Quantidade Minima Adicionais], [TIPO_ITEM], [PIS_Tipo_Calculo], [CST_PIS], [COFINS_TIPO_CALCULO], [CST_COFINS], [CST_CSOSN_Venda], [CSOSN], [PIS_Tipo_Calculo_Entrada], [CST_PIS_Entrada], [COFINS_Tipo_Calculo_Entrada], [CST_COFINS_Entrada], [ExibirComoAdicional], [CodigoExportacao], [UtilizaCodigoBarras], [ExibirComoHappyHour], [CodigoNaturezaReceita], [CodServicoAbrasf], [ExigibilidadeISS], [IndicadorIncentivoFiscal], [NaturezaOperacaoISSQN]) VALUES (@Código, @Produto, @Operador, @Grupo, @Subgrupo, @Não_exibir_no_cardápio, @Preço_Venda, @Preço_Compra, @Fornecedor, @Local_Impressão, @Unidade_Compra, @Tecla_Terminal, @Pesável, @Processado, @Imposto, @Código_Referência, @Auditoria, @Cobrar_Serviço, @Cobrar_Consumação, @Tributo, @setor, @Validade1, @Validade2, @Receita, @Loja, @Descrição_Produto, @Margem_Lucro, @Texto_Fiscal, @Texto_Botão_Touch, @Permitir_Venda_Fracionada, @Complemento, @Desconto_Automatico, @CFOP, @CST, @CSOSN_Entrada, @IPI, @Redução_ICMS, @Exige_Observação, @Tributo_Compra, @Tempo_Adicional_Entrega, @Estoque_OnLine, @Inventario_no_Fechamento, @Medidor_Fluxo_Digitot, @Integracao_Chopp_Control, @ProdutoHappyHour, @Abate_Produto_Happy_Hour, @Codigo_Happy_Hour, @Menor_de_Idade, @Texto_Botao_Pocket, @Bloquear_Preço, @Atualizacao_Preço, @Novo_Preço, @IAT, @IPPT, @Data_Atualização_não_Exibir_no_Cardápio, @Atualização_não_Exibir_no_Cardápio, @Periodicidade_Inventario, @Ordem_Touch, @Ordem_Mais_Vendidos, @Código_Fornecedor, @Nao_Vendavel, @Promo_Habilitado, @Promo_Data_Inicio, @Promo_Data_Fim, @Promo_Hora_Inicio, @Promo_Hora_Fim, @Promo_Domingo, @Promo_Segunda, @Promo_Terça, @Promo_Quarta, @Promo_Quinta, @Promo_Sexta, @Promo_Sabado, @Promo_Preço, @Promo_Percentual, @Vender_Apenas_em_Promo, @Exibe_Adicional, @Exibe_Adicional_em_Cascata, @Um_Adicional, @Nao_Vender_Adicional, @Quantidade_Maxima_Adicionais, @COD_NCM, @Contabilizar_Ticket_medio, @linha_wisr, @PIS, @COFINS, @Quantidade_Minima_Adicionais, @TIPO_ITEM, @PIS_Tipo_Calculo, @CST_PIS, @COFINS_TIPO_CALCULO, @CST_COFINS, @CST_CSOSN_Venda, @CSOSN, @PIS_Tipo_Calculo_Entrada, @CST_PIS_Entrada, @COFINS_Tipo_Calculo_Entrada, @CST_COFINS_Entrada, @ExibirComoAdicional, @CodigoExportacao, @UtilizaCodigoBarras, @ExibirComoHappyHour, @CodigoNaturezaReceita, @CodServicoAbrasf, @ExigibilidadeISS, @IndicadorIncentivoFiscal, @NaturezaOperacaoISSQN)
 GO
 CREATE PROCEDURE [Estoque_Seleciona_Compos_Produto]
 @ProdutoNivel_1 decimal(18,4) = NULL,
@@ -8231,71 +8460,71 @@ AS
 SELECT * FROM [Estoque]
 GO
 CREATE PROCEDURE [Estoque_Terminais_Delete]
-@p1 varchar(255) = NULL,
+@Contador int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Estoque] WHERE [Loja] = @Loja
+DELETE FROM [Estoque] WHERE [Contador] = @Contador AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Filtra_Grade_Numero]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Estoque_Terminais_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Estoque_Terminais_Inserir]
-@p1 varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @Terminal int = NULL,
 @PontoProducao varchar(255) = NULL,
 @Estoque decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Estoque] ([Terminal], [Loja]) VALUES (@Terminal, @Loja)
+INSERT INTO [Estoque] ([Data Atualização], [Operador], [Terminal], [Loja]) VALUES (@Data_Atualização, @Operador, @Terminal, @Loja)
 GO
 CREATE PROCEDURE [Estoque_Terminais_Seleciona_Registro]
-@p1 varchar(255) = NULL,
+@Contador int = NULL,
 @Loja int = NULL,
 @Maximo bit = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Estoque] WHERE (@Contador IS NULL OR [Contador] = @Contador) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Estoque_Terminais_Update]
-@p1 varchar(255) = NULL,
+@Contador int = NULL,
 @Loja int = NULL,
-@p3 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @Terminal int = NULL,
 @PontoProducao varchar(255) = NULL,
 @Estoque decimal(18,4) = NULL
 AS
-UPDATE [Estoque] SET [Terminal] = @Terminal WHERE [Loja] = @Loja
+UPDATE [Estoque] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Terminal] = @Terminal WHERE [Contador] = @Contador AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Verifica_Repetido]
-@p1 varchar(255) = NULL,
+@Terminal int = NULL,
 @PontoProducao varchar(255) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Estoque_Update_Registro_01_30]
-@p1 varchar(255) = NULL,
-@p2 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Nome_Produto varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @Estoque decimal(18,4) = NULL,
 @Quantidade_Mínima decimal(18,4) = NULL,
 @UnidadeVenda varchar(255) = NULL,
 @Grupo varchar(255) = NULL,
 @Subgrupo varchar(255) = NULL,
 @Produto_Composto bit = NULL,
-@NaoExibirCardapio bit = NULL,
+@Não_exibir_no_cardápio bit = NULL,
 @Preço_Venda decimal(18,4) = NULL,
 @Preço_Compra decimal(18,4) = NULL,
 @FornNomeAnt varchar(255) = NULL,
@@ -8304,7 +8533,7 @@ CREATE PROCEDURE [Estoque_Update_Registro_01_30]
 @Unidade_Compra varchar(255) = NULL,
 @Tecla_Terminal varchar(255) = NULL,
 @Pesável bit = NULL,
-@Processado decimal(18,4) = NULL,
+@Processado bit = NULL,
 @UcDadosFiscais1 decimal(18,4) = NULL,
 @RefAnt varchar(255) = NULL,
 @Auditoria bit = NULL,
@@ -8317,18 +8546,18 @@ CREATE PROCEDURE [Estoque_Update_Registro_01_30]
 @Validade2 varchar(255) = NULL,
 @Receita varchar(255) = NULL,
 @CreditosPromoter decimal(18,4) = NULL,
-@QuantidadeMaximaVenda decimal(18,4) = NULL,
+@Quantidade_Venda decimal(18,4) = NULL,
 @Descrição_Produto varchar(255) = NULL,
 @Margem_Lucro decimal(18,4) = NULL,
 @UcDadosFiscais13 varchar(255) = NULL,
-@TextoBotao varchar(255) = NULL,
+@Texto_Botão_Touch varchar(255) = NULL,
 @CodigoProduto int = NULL,
 @Loja int = NULL,
 @Permitir_Venda_Fracionada bit = NULL,
 @Imprimir_Boqueta varchar(255) = NULL,
 @Imprimir_Ticket_1_a_1 varchar(255) = NULL,
 @ChkComplemento bit = NULL,
-@ChkDescontoAutomatico bit = NULL,
+@Desconto_Automatico decimal(18,4) = NULL,
 @ColorEdit1 varchar(255) = NULL,
 @ColorEdit2 varchar(255) = NULL,
 @ColorEdit3 varchar(255) = NULL,
@@ -8337,94 +8566,94 @@ CREATE PROCEDURE [Estoque_Update_Registro_01_30]
 @IsCsosn bit = NULL,
 @IPI decimal(18,4) = NULL,
 @Redução_ICMS decimal(18,4) = NULL,
-@Exige_Observação decimal(18,4) = NULL,
+@Exige_Observação bit = NULL,
 @Tributo_Compra varchar(255) = NULL,
-@TempoEntregaAdicional decimal(18,4) = NULL,
-@NaoEstoqueOnLine bit = NULL,
+@Tempo_Adicional_Entrega int = NULL,
+@Estoque_OnLine bit = NULL,
 @p56 bit = NULL,
 @Inventario bit = NULL,
 @Digitot bit = NULL,
-@DigitotMedidor decimal(18,4) = NULL,
-@ChoppControl bit = NULL,
+@Medidor_Fluxo_Digitot varchar(255) = NULL,
+@Integracao_Chopp_Control bit = NULL,
 @ProdutoHappyHour varchar(255) = NULL,
-@Abate_Produto_Happy_Hour decimal(18,4) = NULL,
+@Abate_Produto_Happy_Hour bit = NULL,
 @Codigo_Happy_Hour int = NULL,
-@MenorIdade bit = NULL,
-@TextoPocket varchar(255) = NULL,
+@Menor_de_Idade bit = NULL,
+@Texto_Botao_Pocket varchar(255) = NULL,
 @PontoDesconto decimal(18,4) = NULL,
 @Bloquear_Preço decimal(18,4) = NULL,
-@DataAtualizacaoPreco datetime = NULL,
+@Atualizacao_Preço datetime = NULL,
 @Novo_Preço decimal(18,4) = NULL,
 @UcDadosFiscais14 varchar(255) = NULL,
 @UcDadosFiscais15 varchar(255) = NULL,
 @Data_Atualização_não_Exibir_no_Cardápio datetime = NULL,
-@AtualizacaoNaoExibirCardapio bit = NULL,
+@Atualização_não_Exibir_no_Cardápio bit = NULL,
 @Periodicidade_Inventario varchar(255) = NULL,
 @OrdemSubgrupo decimal(18,4) = NULL,
 @MaisVendido bit = NULL,
-@OrdemMaisVendido decimal(18,4) = NULL,
+@Ordem_Mais_Vendidos int = NULL,
 @Plano1 varchar(255) = NULL,
 @Plano2 varchar(255) = NULL,
 @Imprimir_Monitor bit = NULL,
 @FornAnt decimal(18,4) = NULL,
 @Nao_Vendavel bit = NULL,
-@Promo_Habilitado decimal(18,4) = NULL,
+@Promo_Habilitado bit = NULL,
 @Promo_Data_Inicio datetime = NULL,
 @Promo_Data_Fim datetime = NULL,
 @Promo_Hora_Inicio varchar(255) = NULL,
 @Promo_Hora_Fim varchar(255) = NULL,
-@Promo_Domingo decimal(18,4) = NULL,
-@Promo_Segunda decimal(18,4) = NULL,
-@Promo_Terça decimal(18,4) = NULL,
-@Promo_Quarta decimal(18,4) = NULL,
-@Promo_Quinta decimal(18,4) = NULL,
-@Promo_Sexta decimal(18,4) = NULL,
-@Promo_Sabado decimal(18,4) = NULL,
+@Promo_Domingo bit = NULL,
+@Promo_Segunda bit = NULL,
+@Promo_Terça bit = NULL,
+@Promo_Quarta bit = NULL,
+@Promo_Quinta bit = NULL,
+@Promo_Sexta bit = NULL,
+@Promo_Sabado bit = NULL,
 @Promo_Preço decimal(18,4) = NULL,
 @Promo_Percentual decimal(18,4) = NULL,
 @VenderEmPromocao bit = NULL,
-@Exibe_Adicional decimal(18,4) = NULL,
-@AdicionalApenasCascata bit = NULL,
-@ApenasUmAdicional bit = NULL,
+@Exibe_Adicional bit = NULL,
+@Exibe_Adicional_em_Cascata bit = NULL,
+@Um_Adicional bit = NULL,
 @Nao_Vender_Adicional bit = NULL,
 @Quantidade_Maxima_Adicionais decimal(18,4) = NULL,
 @UcDadosFiscais16 varchar(255) = NULL,
-@Contabilizar_Ticket_medio decimal(18,4) = NULL,
+@Contabilizar_Ticket_medio bit = NULL,
 @linha_wisr varchar(255) = NULL,
 @AliquotaPISPer decimal(18,4) = NULL,
 @AliquotaCOFINSPer decimal(18,4) = NULL,
 @Quantidade_Minima_Adicionais decimal(18,4) = NULL,
 @UcDadosFiscais17 varchar(255) = NULL,
 @AliquotaPISValor decimal(18,4) = NULL,
-@TipoCalculoPIS decimal(18,4) = NULL,
+@PIS_Tipo_Calculo varchar(255) = NULL,
 @UcDadosFiscais18 varchar(255) = NULL,
 @AliquotaCOFINSValor decimal(18,4) = NULL,
-@TipoCalculoCOFINS decimal(18,4) = NULL,
+@COFINS_TIPO_CALCULO varchar(255) = NULL,
 @UcDadosFiscais19 varchar(255) = NULL,
 @UcDadosFiscais110 decimal(18,4) = NULL,
 @UcDadosFiscais111 varchar(255) = NULL,
 @PilotoFiscalEntrada varchar(255) = NULL,
-@IsCsosnEntrada bit = NULL,
+@CSOSN_Entrada bit = NULL,
 @AliquotaPISValorEntrada decimal(18,4) = NULL,
 @AliquotaPISPerEntrada decimal(18,4) = NULL,
-@TipoCalculoPisEntrada varchar(255) = NULL,
+@PIS_Tipo_Calculo_Entrada varchar(255) = NULL,
 @CST_PIS_Entrada varchar(255) = NULL,
 @AliquotaCOFINSValorEntrada decimal(18,4) = NULL,
 @AliquotaCOFINSPerEntrada decimal(18,4) = NULL,
-@TipoCalculoCofinsEntrada varchar(255) = NULL,
+@COFINS_Tipo_Calculo_Entrada varchar(255) = NULL,
 @CST_COFINS_Entrada varchar(255) = NULL,
 @PermitirIdentificacao bit = NULL,
-@ExibiComoAdicional bit = NULL,
+@ExibirComoAdicional bit = NULL,
 @CodigoExportacao int = NULL,
-@CodigoBarras bit = NULL,
-@ExibirHappyHour bit = NULL,
+@UtilizaCodigoBarras bit = NULL,
+@ExibirComoHappyHour bit = NULL,
 @CodigoNaturezaReceita int = NULL,
 @CodServiceIss varchar(255) = NULL,
 @ExigibilidadeISS varchar(255) = NULL,
-@IncentivoFiscal bit = NULL,
+@IndicadorIncentivoFiscal bit = NULL,
 @NaturezaServicoIss decimal(18,4) = NULL
 AS
-UPDATE [Estoque] SET [Quantidade Mínima] = @Quantidade_Mínima, [Grupo] = @Grupo, [Subgrupo] = @Subgrupo, [Produto Composto] = @Produto_Composto, [Preço Venda] = @Preço_Venda, [Preço Compra] = @Preço_Compra, [Local Impressão] = @Local_Impressão, [Unidade Compra] = @Unidade_Compra, [Tecla Terminal] = @Tecla_Terminal, [Pesável] = @Pesável, [Processado] = @Processado, [Auditoria] = @Auditoria, [Cobrar Serviço] = @Cobrar_Serviço, [Cobrar Consumação] = @Cobrar_Consumação, [setor] = @setor, [Validade1] = @Validade1, [Validade2] = @Validade2, [Receita] = @Receita, [Descrição Produto] = @Descrição_Produto, [Margem Lucro] = @Margem_Lucro, [Permitir Venda Fracionada] = @Permitir_Venda_Fracionada, [Imprimir Boqueta] = @Imprimir_Boqueta, [Imprimir Ticket 1 a 1] = @Imprimir_Ticket_1_a_1, [IPI] = @IPI, [Redução ICMS] = @Redução_ICMS, [Exige Observação] = @Exige_Observação, [Tributo Compra] = @Tributo_Compra, [ProdutoHappyHour] = @ProdutoHappyHour, [Abate Produto Happy Hour] = @Abate_Produto_Happy_Hour, [Bloquear Preço] = @Bloquear_Preço, [Novo Preço] = @Novo_Preço, [Data Atualização não Exibir no Cardápio] = @Data_Atualização_não_Exibir_no_Cardápio, [Periodicidade Inventario] = @Periodicidade_Inventario, [Imprimir Monitor] = @Imprimir_Monitor, [Nao Vendavel] = @Nao_Vendavel, [Promo Habilitado] = @Promo_Habilitado, [Promo Data Inicio] = @Promo_Data_Inicio, [Promo Data Fim] = @Promo_Data_Fim, [Promo Hora Inicio] = @Promo_Hora_Inicio, [Promo Hora Fim] = @Promo_Hora_Fim, [Promo Domingo] = @Promo_Domingo, [Promo Segunda] = @Promo_Segunda, [Promo Terça] = @Promo_Terça, [Promo Quarta] = @Promo_Quarta, [Promo Quinta] = @Promo_Quinta, [Promo Sexta] = @Promo_Sexta, [Promo Sabado] = @Promo_Sabado, [Promo Preço] = @Promo_Preço, [Promo Percentual] = @Promo_Percentual, [Exibe Adicional] = @Exibe_Adicional, [Nao Vender Adicional] = @Nao_Vender_Adicional, [Quantidade Maxima Adicionais] = @Quantidade_Maxima_Adicionais, [Contabilizar_Ticket_medio] = @Contabilizar_Ticket_medio, [linha_wisr] = @linha_wisr, [Quantidade Minima Adicionais] = @Quantidade_Minima_Adicionais, [CST_PIS_Entrada] = @CST_PIS_Entrada, [CST_COFINS_Entrada] = @CST_COFINS_Entrada, [ExigibilidadeISS] = @ExigibilidadeISS WHERE [CodigoProduto] = @CodigoProduto AND [Loja] = @Loja AND [Codigo Happy Hour] = @Codigo_Happy_Hour AND [CodigoExportacao] = @CodigoExportacao AND [CodigoNaturezaReceita] = @CodigoNaturezaReceita
+UPDATE [Estoque] SET [Nome Produto] = @Nome_Produto, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Quantidade Mínima] = @Quantidade_Mínima, [Grupo] = @Grupo, [Subgrupo] = @Subgrupo, [Produto Composto] = @Produto_Composto, [Não exibir no cardápio] = @Não_exibir_no_cardápio, [Preço Venda] = @Preço_Venda, [Preço Compra] = @Preço_Compra, [Local Impressão] = @Local_Impressão, [Unidade Compra] = @Unidade_Compra, [Tecla Terminal] = @Tecla_Terminal, [Pesável] = @Pesável, [Processado] = @Processado, [Auditoria] = @Auditoria, [Cobrar Serviço] = @Cobrar_Serviço, [Cobrar Consumação] = @Cobrar_Consumação, [setor] = @setor, [Validade1] = @Validade1, [Validade2] = @Validade2, [Receita] = @Receita, [Quantidade Venda] = @Quantidade_Venda, [Descrição Produto] = @Descrição_Produto, [Margem Lucro] = @Margem_Lucro, [Texto Botão Touch] = @Texto_Botão_Touch, [Permitir Venda Fracionada] = @Permitir_Venda_Fracionada, [Imprimir Boqueta] = @Imprimir_Boqueta, [Imprimir Ticket 1 a 1] = @Imprimir_Ticket_1_a_1, [Desconto Automatico] = @Desconto_Automatico, [IPI] = @IPI, [Redução ICMS] = @Redução_ICMS, [Exige Observação] = @Exige_Observação, [Tributo Compra] = @Tributo_Compra, [Tempo Adicional Entrega] = @Tempo_Adicional_Entrega, [Estoque OnLine] = @Estoque_OnLine, [Medidor Fluxo Digitot] = @Medidor_Fluxo_Digitot, [Integracao Chopp Control] = @Integracao_Chopp_Control, [ProdutoHappyHour] = @ProdutoHappyHour, [Abate Produto Happy Hour] = @Abate_Produto_Happy_Hour, [Menor de Idade] = @Menor_de_Idade, [Texto Botao Pocket] = @Texto_Botao_Pocket, [Bloquear Preço] = @Bloquear_Preço, [Atualizacao Preço] = @Atualizacao_Preço, [Novo Preço] = @Novo_Preço, [Data Atualização não Exibir no Cardápio] = @Data_Atualização_não_Exibir_no_Cardápio, [Atualização não Exibir no Cardápio] = @Atualização_não_Exibir_no_Cardápio, [Periodicidade Inventario] = @Periodicidade_Inventario, [Ordem Mais Vendidos] = @Ordem_Mais_Vendidos, [Imprimir Monitor] = @Imprimir_Monitor, [Nao Vendavel] = @Nao_Vendavel, [Promo Habilitado] = @Promo_Habilitado, [Promo Data Inicio] = @Promo_Data_Inicio, [Promo Data Fim] = @Promo_Data_Fim, [Promo Hora Inicio] = @Promo_Hora_Inicio, [Promo Hora Fim] = @Promo_Hora_Fim, [Promo Domingo] = @Promo_Domingo, [Promo Segunda] = @Promo_Segunda, [Promo Terça] = @Promo_Terça, [Promo Quarta] = @Promo_Quarta, [Promo Quinta] = @Promo_Quinta, [Promo Sexta] = @Promo_Sexta, [Promo Sabado] = @Promo_Sabado, [Promo Preço] = @Promo_Preço, [Promo Percentual] = @Promo_Percentual, [Exibe Adicional] = @Exibe_Adicional, [Exibe Adicional em Cascata] = @Exibe_Adicional_em_Cascata, [Um Adicional] = @Um_Adicional, [Nao Vender Adicional] = @Nao_Vender_Adicional, [Quantidade Maxima Adicionais] = @Quantidade_Maxima_Adicionais, [Contabilizar_Ticket_medio] = @Contabilizar_Ticket_medio, [linha_wisr] = @linha_wisr, [Quantidade Minima Adicionais] = @Quantidade_Minima_Adicionais, [PIS_Tipo_Calculo] = @PIS_Tipo_Calculo, [COFINS_TIPO_CALCULO] = @COFINS_TIPO_CALCULO, [CSOSN_Entrada] = @CSOSN_Entrada, [PIS_Tipo_Calculo_Entrada] = @PIS_Tipo_Calculo_Entrada, [CST_PIS_Entrada] = @CST_PIS_Entrada, [COFINS_Tipo_Calculo_Entrada] = @COFINS_Tipo_Calculo_Entrada, [CST_COFINS_Entrada] = @CST_COFINS_Entrada, [ExibirComoAdicional] = @ExibirComoAdicional, [UtilizaCodigoBarras] = @UtilizaCodigoBarras, [ExibirComoHappyHour] = @ExibirComoHappyHour, [ExigibilidadeISS] = @ExigibilidadeISS, [IndicadorIncentivoFiscal] = @IndicadorIncentivoFiscal WHERE [CodigoProduto] = @CodigoProduto AND [Loja] = @Loja AND [Codigo Happy Hour] = @Codigo_Happy_Hour AND [CodigoExportacao] = @CodigoExportacao AND [CodigoNaturezaReceita] = @CodigoNaturezaReceita
 GO
 CREATE PROCEDURE [Estoque_Verifica_Auxiliar]
 @Terminal int = NULL,
@@ -8449,9 +8678,9 @@ CREATE PROCEDURE [EstoqueAuxiliar_Cria]
 @Código_Produto float = NULL,
 @Quantidade_Transferência decimal(18,4) = NULL,
 @Código_Estoque decimal(18,4) = NULL,
-@LojaEstoque decimal(18,4) = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque Auxiliar] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto) AND (@Código_Estoque IS NULL OR [Código Estoque] = @Código_Estoque)
+SELECT * FROM [Estoque Auxiliar] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto) AND (@Código_Estoque IS NULL OR [Código Estoque] = @Código_Estoque) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [EstoqueFornecedor_Delete]
 @CodigoProduto int = NULL,
@@ -8465,9 +8694,9 @@ CREATE PROCEDURE [EstoqueFornecedor_Insert]
 @CodigoProduto int = NULL,
 @Loja int = NULL,
 @Fornecedor varchar(255) = NULL,
-@x01txtCodigoReferencia varchar(255) = NULL
+@Código_Referência varchar(255) = NULL
 AS
-INSERT INTO [Estoque] ([CodigoProduto], [Loja], [Fornecedor]) VALUES (@CodigoProduto, @Loja, @Fornecedor)
+INSERT INTO [Estoque] ([CodigoProduto], [Loja], [Fornecedor], [Código Referência]) VALUES (@CodigoProduto, @Loja, @Fornecedor, @Código_Referência)
 GO
 CREATE PROCEDURE [EstoqueFornecedor_Select]
 @CodigoProduto int = NULL
@@ -8481,14 +8710,14 @@ AS
 SELECT * FROM [Estoque] WHERE (@Codigo_Produto_1 IS NULL OR [CodigoProduto] = @Codigo_Produto_1) AND (@Loja_2 IS NULL OR [Loja] = @Loja_2)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Finalizar]
-@p1 varchar(255) = NULL,
-@AberturaData datetime = NULL,
+@Nº_Caixa int = NULL,
+@Data_Hora_Abertura datetime = NULL,
 @Fechamento decimal(18,4) = NULL
 AS
-SELECT * FROM [Fechamento de Caixa]
+SELECT * FROM [Fechamento de Caixa] WHERE (@Nº_Caixa IS NULL OR [Nº Caixa] = @Nº_Caixa)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir]
-@p1 varchar(255) = NULL,
+@ClassesSelleRioNet varchar(255) = NULL,
 @Abertura datetime = NULL,
 @Operador_Abertura varchar(255) = NULL,
 @SaldoAbertura decimal(18,4) = NULL,
@@ -8509,7 +8738,7 @@ AS
 INSERT INTO [Fechamento de Caixa] ([Operador Abertura], [Troco], [Período], [Operador Fechamento], [Loja], [Importado], [Finalizado]) VALUES (@Operador_Abertura, @Troco, @Período, @Operador_Fechamento, @Loja, @Importado, @Finalizado)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir_Abertura]
-@p1 varchar(255) = NULL,
+@Fechamento datetime = NULL,
 @Operador_Fechamento varchar(255) = NULL,
 @NFechamento decimal(18,4) = NULL,
 @Loja int = NULL
@@ -8544,27 +8773,27 @@ CREATE PROCEDURE [Fechamento_Conta_Mesa_Cartao]
 @Loja_Cliente_13 varchar(255) = NULL,
 @Nº_Cupom_Central_14 int = NULL,
 @Validador_Desconto_15 decimal(18,4) = NULL,
-@Valor_Desconto_Combo varchar(255) = NULL,
-@Valor_Taxa_Entrega varchar(255) = NULL,
+@Valor_Desconto_Combo decimal(18,4) = NULL,
+@Valor_Taxa_Entrega decimal(18,4) = NULL,
 @Valor_Desconto_7 decimal(18,4) = NULL,
-@Operador_Desconto_10 decimal(18,4) = NULL,
+@Operador_Desconto_10 varchar(255) = NULL,
 @Motivo_Desconto_11 decimal(18,4) = NULL,
 @Cliente_Desconto_12 decimal(18,4) = NULL
 AS
-SELECT * FROM [Fechamento de Caixa] WHERE (@Nº_Cupom_1 IS NULL OR [Nº Cupom] = @Nº_Cupom_1) AND (@Mesa_2 IS NULL OR [Mesa] = @Mesa_2) AND (@Nº_Pessoas_6 IS NULL OR [Nº Pessoas] = @Nº_Pessoas_6) AND (@Numero_Sequencia_9 IS NULL OR [Numero Sequencia] = @Numero_Sequencia_9) AND (@Loja_Cliente_13 IS NULL OR [Loja Cliente] = @Loja_Cliente_13) AND (@Nº_Cupom_Central_14 IS NULL OR [Nº Cupom Central] = @Nº_Cupom_Central_14)
+SELECT * FROM [Fechamento de Caixa] WHERE (@Nº_Cupom_1 IS NULL OR [Nº Cupom] = @Nº_Cupom_1) AND (@Mesa_2 IS NULL OR [Mesa] = @Mesa_2) AND (@Nº_Pessoas_6 IS NULL OR [Nº Pessoas] = @Nº_Pessoas_6) AND (@Numero_Sequencia_9 IS NULL OR [Numero Sequencia] = @Numero_Sequencia_9) AND (@Loja_Cliente_13 IS NULL OR [Loja Cliente] = @Loja_Cliente_13) AND (@Nº_Cupom_Central_14 IS NULL OR [Nº Cupom] = @Nº_Cupom_Central_14)
 GO
 CREATE PROCEDURE [Fechamento_Conta_Mudar_Operador]
-@p1 varchar(255) = NULL,
+@Mesa int = NULL,
 @Operador_Fechamento varchar(255) = NULL
 AS
-SELECT * FROM [Fechamento de Caixa]
+SELECT * FROM [Fechamento de Caixa] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa)
 GO
 CREATE PROCEDURE [Fechamento_Conta_Seleciona_Atendentes]
-@p1 varchar(255) = NULL,
+@Mesa int = NULL,
 @Config_Conta_Exibir_Todos_Atendentes_NaConta bit = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Fechamento de Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Fechamento de Caixa] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Fechamento_Conta_Seleciona_Infos]
 AS
@@ -8581,9 +8810,9 @@ AS
 SELECT * FROM [Fechamento de Caixa] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa)
 GO
 CREATE PROCEDURE [Fechamento_Inserir_Conciliacao]
-@p1 varchar(255) = NULL,
+@Data_Hora_Abertura datetime = NULL,
 @Nº_Caixa int = NULL,
-@OperadorAb varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @codigoPedidoVenda varchar(255) = NULL,
 @Tipo_Pagamento bit = NULL,
 @Valor_Apurado decimal(18,4) = NULL,
@@ -8603,29 +8832,29 @@ CREATE PROCEDURE [Fechamento_Inserir_Conciliacao]
 @Conciliado bit = NULL,
 @Local bit = NULL,
 @Fechamento decimal(18,4) = NULL,
-@Operador varchar(255) = NULL,
+@Operador2 varchar(255) = NULL,
 @Credor varchar(255) = NULL,
 @Agencia varchar(255) = NULL,
 @cancelamentoPedidoVenda bit = NULL
 AS
-INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Tipo Pagamento], [Valor Apurado], [Loja], [Data/Hora Fechamento], [Período], [Operador], [Credor]) VALUES (@Nº_Caixa, @Tipo_Pagamento, @Valor_Apurado, @Loja, @Data_Hora_Fechamento, @Período, @Operador, @Credor)
+INSERT INTO [Fechamento de Caixa] ([Data/Hora Abertura], [Nº Caixa], [Operador], [Tipo Pagamento], [Valor Apurado], [Loja], [Data/Hora Fechamento], [Período], [Credor]) VALUES (@Data_Hora_Abertura, @Nº_Caixa, @Operador, @Tipo_Pagamento, @Valor_Apurado, @Loja, @Data_Hora_Fechamento, @Período, @Credor)
 GO
 CREATE PROCEDURE [Fechamento_Seleciona_NºAtual]
 AS
 SELECT * FROM [Fechamento de Caixa]
 GO
 CREATE PROCEDURE [Fechamentos_Recebidos_Select]
-@p1 varchar(255) = NULL,
 @Arquivo decimal(18,4) = NULL,
 @Arquivo2 decimal(18,4) = NULL,
 @Arquivo3 decimal(18,4) = NULL,
+@Arquivo4 decimal(18,4) = NULL,
 @Tabela varchar(255) = NULL,
-@Arquivo4 varchar(255) = NULL
+@Arquivo5 varchar(255) = NULL
 AS
 SELECT * FROM [Fechamentos Recebidos]
 GO
 CREATE PROCEDURE [Fidelidade_Update_Cliente_Produto]
-@p1 varchar(255) = NULL,
+@Mesa decimal(18,4) = NULL,
 @Cliente varchar(255) = NULL,
 @Loja_Cliente decimal(18,4) = NULL
 AS
@@ -8637,7 +8866,7 @@ DELETE FROM [Fluxo de Caixa]
 GO
 CREATE PROCEDURE [Folha_Inventario_filtra_relatorio]
 @DataInicio datetime = NULL,
-@p2 varchar(255) = NULL,
+@DataFim varchar(255) = NULL,
 @loja int = NULL,
 @PrecoMedio bit = NULL,
 @Detalhe_Data bit = NULL
@@ -8645,7 +8874,7 @@ AS
 SELECT * FROM [Folha_Inventario] WHERE (@loja IS NULL OR [loja] = @loja)
 GO
 CREATE PROCEDURE [Folha_Inventario_Insert_Registro]
-@p1 varchar(255) = NULL,
+@data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
 @preco decimal(18,4) = NULL,
@@ -8658,9 +8887,9 @@ CREATE PROCEDURE [Folha_Inventario_Insert_Registro]
 @saida_transf_loja decimal(18,4) = NULL,
 @entrada_transf_loja decimal(18,4) = NULL,
 @Inventario decimal(18,4) = NULL,
-@inventariado decimal(18,4) = NULL
+@inventariado bit = NULL
 AS
-INSERT INTO [Folha_Inventario] ([Código Produto], [loja], [inventariado]) VALUES (@Código_Produto, @loja, @inventariado)
+INSERT INTO [Folha_Inventario] ([data], [Código Produto], [loja], [inventariado]) VALUES (@data, @Código_Produto, @loja, @inventariado)
 GO
 CREATE PROCEDURE [Folha_Inventario_Insert_Registro_GERAL]
 @data datetime = NULL,
@@ -8688,7 +8917,8 @@ CREATE PROCEDURE [Folha_Inventario_update_desperdicio]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
-@Qtde decimal(18,4) = NULL
+@Qtde decimal(18,4) = NULL,
+@vbNewLine datetime = NULL
 AS
 UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
@@ -8697,7 +8927,8 @@ CREATE PROCEDURE [Folha_Inventario_update_entrada]
 @Código_Produto float = NULL,
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
-@Custo_UN decimal(18,4) = NULL
+@Custo_UN decimal(18,4) = NULL,
+@vbNewLine datetime = NULL
 AS
 UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
@@ -8705,7 +8936,8 @@ CREATE PROCEDURE [Folha_Inventario_update_entrada_transferencia_loja]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
-@Qtde decimal(18,4) = NULL
+@Qtde decimal(18,4) = NULL,
+@vbNewLine datetime = NULL
 AS
 UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
@@ -8713,7 +8945,8 @@ CREATE PROCEDURE [Folha_Inventario_update_inventario]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
-@Qtde decimal(18,4) = NULL
+@Qtde decimal(18,4) = NULL,
+@vbNewLine datetime = NULL
 AS
 UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
@@ -8721,7 +8954,8 @@ CREATE PROCEDURE [Folha_Inventario_update_saida_almoxarifado]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
-@Qtde decimal(18,4) = NULL
+@Qtde decimal(18,4) = NULL,
+@vbNewLine datetime = NULL
 AS
 UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
@@ -8729,7 +8963,8 @@ CREATE PROCEDURE [Folha_Inventario_update_saida_transferencia_loja]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
-@Qtde decimal(18,4) = NULL
+@Qtde decimal(18,4) = NULL,
+@vbNewLine datetime = NULL
 AS
 UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
@@ -8737,7 +8972,8 @@ CREATE PROCEDURE [Folha_Inventario_update_venda]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
-@Qtde decimal(18,4) = NULL
+@Qtde decimal(18,4) = NULL,
+@vbCrLf datetime = NULL
 AS
 UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
@@ -8752,35 +8988,35 @@ AS
 DELETE FROM [Formas de Pagamento] WHERE [Loja] = @Loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Conta_Deposito]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida2 decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Numero]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Formas_Pagamento_Inserir]
-@p1 varchar(255) = NULL,
+@Pagamento varchar(255) = NULL,
 @ContaDeposito decimal(18,4) = NULL,
 @PlanoContas1 varchar(255) = NULL,
 @PlanoContas2 varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Formas de Pagamento] ([Loja]) VALUES (@Loja)
+INSERT INTO [Formas de Pagamento] ([Operador], [Loja]) VALUES (@Operador, @Loja)
 GO
 CREATE PROCEDURE [Formas_Pagamento_Seleciona_Registro]
 @Codigo decimal(18,4) = NULL,
@@ -8792,6 +9028,18 @@ CREATE PROCEDURE [Formas_Pagamento_Seleciona_Registro_Maximo]
 @Loja int = NULL
 AS
 SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Formas_Pagamento_Update]
+@Codigo decimal(18,4) = NULL,
+@Loja int = NULL,
+@Pagamento varchar(255) = NULL,
+@ContaDeposito decimal(18,4) = NULL,
+@PlanoContas1 varchar(255) = NULL,
+@PlanoContas2 varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@p8 datetime = NULL
+AS
+UPDATE [Formas de Pagamento] SET [Operador] = @Operador WHERE [Loja] = @Loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Verifica_Cadastrada]
 @Pagamento varchar(255) = NULL,
@@ -8809,19 +9057,19 @@ AS
 DELETE FROM [Fornecedores] WHERE [Código Fornecedor] = @Código_Fornecedor
 GO
 CREATE PROCEDURE [Fornecedores_Filtra_Grade_Codigo]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL
 AS
 SELECT * FROM [Fornecedores]
 GO
 CREATE PROCEDURE [Fornecedores_Filtra_Grade_Numerico]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Fornecedores]
 GO
 CREATE PROCEDURE [Fornecedores_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Fornecedores]
@@ -8829,7 +9077,7 @@ GO
 CREATE PROCEDURE [Fornecedores_Inserir_Registro]
 @GUID varchar(255) = NULL,
 @Nome_Fornecedor varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @Endereço varchar(255) = NULL,
 @Bairro varchar(255) = NULL,
 @Cidade varchar(255) = NULL,
@@ -8854,7 +9102,7 @@ CREATE PROCEDURE [Fornecedores_Inserir_Registro]
 @Numero int = NULL,
 @Complemento varchar(255) = NULL
 AS
-INSERT INTO [Fornecedores] ([Nome Fornecedor], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [e-mail], [Contato], [Mala Direta], [Observação], [www], [Numero], [Complemento]) VALUES (@Nome_Fornecedor, @Endereço, @Bairro, @Cidade, @Estado, @CEP, @DDI, @País, @DDD, @Telefone, @Fax, @e_mail, @Contato, @Mala_Direta, @Observação, @www, @Numero, @Complemento)
+INSERT INTO [Fornecedores] ([Nome Fornecedor], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [e-mail], [Contato], [Mala Direta], [Observação], [www], [Numero], [Complemento]) VALUES (@Nome_Fornecedor, @Operador, @Endereço, @Bairro, @Cidade, @Estado, @CEP, @DDI, @País, @DDD, @Telefone, @Fax, @e_mail, @Contato, @Mala_Direta, @Observação, @www, @Numero, @Complemento)
 GO
 CREATE PROCEDURE [Fornecedores_Seleciona_Registro]
 @Codigo decimal(18,4) = NULL
@@ -8867,9 +9115,9 @@ AS
 SELECT * FROM [Fornecedores]
 GO
 CREATE PROCEDURE [Fornecedores_Update_Registro]
-@p1 varchar(255) = NULL,
-@p2 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Nome_Fornecedor varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @Endereço varchar(255) = NULL,
 @Bairro varchar(255) = NULL,
 @Cidade varchar(255) = NULL,
@@ -8895,29 +9143,31 @@ CREATE PROCEDURE [Fornecedores_Update_Registro]
 @Numero int = NULL,
 @Complemento varchar(255) = NULL
 AS
-UPDATE [Fornecedores] SET [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @País, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [e-mail] = @e_mail, [Contato] = @Contato, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [www] = @www, [Complemento] = @Complemento WHERE [Código Fornecedor] = @Código_Fornecedor AND [Numero] = @Numero
+UPDATE [Fornecedores] SET [Nome Fornecedor] = @Nome_Fornecedor, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @País, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [e-mail] = @e_mail, [Contato] = @Contato, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [www] = @www, [Complemento] = @Complemento WHERE [Código Fornecedor] = @Código_Fornecedor AND [Numero] = @Numero
 GO
 CREATE PROCEDURE [FTP_GravaLog]
 @Tipo_Acao int = NULL,
 @SQL text = NULL,
 @Data_Inicio datetime = NULL,
 @Data_Termino datetime = NULL,
-@SQL2 decimal(18,4) = NULL
+@SQL2 decimal(18,4) = NULL,
+@Erro_Ftp varchar(255) = NULL
 AS
 SELECT * FROM [FTP]
 GO
 CREATE PROCEDURE [FTP_Inserir]
 @SQL text = NULL,
 @SQL2 varchar(255) = NULL,
-@SQL3 varchar(255) = NULL
+@SQL3 varchar(255) = NULL,
+@Porta int = NULL
 AS
-INSERT INTO [FTP] ([SQL]) VALUES (@SQL)
+INSERT INTO [FTP] ([SQL], [Porta]) VALUES (@SQL, @Porta)
 GO
 CREATE PROCEDURE [Funcionario_Seleciona_Nome]
-@InputDado decimal(18,4) = NULL,
+@Codigo float = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Funcionários] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Funcionarios_Carrega_Grade]
 AS
@@ -8929,27 +9179,26 @@ AS
 DELETE FROM [Funcionários] WHERE [Código Funcionário] = @Código_Funcionário
 GO
 CREATE PROCEDURE [Funcionarios_Filtra_Grade_Codigo]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Funcionários] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Funcionarios_Filtra_Grade_Numerico]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Funcionários] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Funcionarios_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Funcionários]
 GO
 CREATE PROCEDURE [Funcionarios_Inserir_Registro_01_26]
-@p1 varchar(255) = NULL,
 @STR varchar(255) = NULL,
 @STR2 varchar(255) = NULL,
 @STR3 varchar(255) = NULL,
@@ -8974,14 +9223,15 @@ CREATE PROCEDURE [Funcionarios_Inserir_Registro_01_26]
 @STR22 varchar(255) = NULL,
 @STR23 varchar(255) = NULL,
 @STR24 varchar(255) = NULL,
-@ChkPerfil bit = NULL,
 @STR25 varchar(255) = NULL,
+@ChkPerfil bit = NULL,
 @STR26 varchar(255) = NULL,
 @STR27 varchar(255) = NULL,
 @STR28 varchar(255) = NULL,
 @STR29 varchar(255) = NULL,
 @STR30 varchar(255) = NULL,
-@Agente decimal(18,4) = NULL
+@STR31 varchar(255) = NULL,
+@Agente bit = NULL
 AS
 INSERT INTO [Funcionários] ([Agente]) VALUES (@Agente)
 GO
@@ -8991,9 +9241,9 @@ AS
 SELECT * FROM [Funcionários] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
 GO
 CREATE PROCEDURE [Funcionarios_Update_Registro_01_26]
-@p1 varchar(255) = NULL,
-@p2 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Nome_Funcionário varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @Endereço varchar(255) = NULL,
 @Bairro varchar(255) = NULL,
 @Cidade varchar(255) = NULL,
@@ -9012,20 +9262,20 @@ CREATE PROCEDURE [Funcionarios_Update_Registro_01_26]
 @Observação varchar(255) = NULL,
 @Comissão varchar(255) = NULL,
 @Tablita bit = NULL,
-@MaoTouch varchar(255) = NULL,
+@Mão_Touch_Screen varchar(255) = NULL,
 @DDD varchar(255) = NULL,
 @Código_Funcionário int = NULL,
 @Loja int = NULL,
-@Perfil decimal(18,4) = NULL,
+@Perfil bit = NULL,
 @Perfil2 decimal(18,4) = NULL,
 @Repique varchar(255) = NULL,
 @Cidade2 decimal(18,4) = NULL,
 @Estado2 decimal(18,4) = NULL,
 @Numero int = NULL,
 @Complemento varchar(255) = NULL,
-@Agente decimal(18,4) = NULL
+@Agente bit = NULL
 AS
-UPDATE [Funcionários] SET [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [Telefone] = @Telefone, [Carteira Profissional] = @Carteira_Profissional, [CPF] = @CPF, [Setor] = @Setor, [Cargo] = @Cargo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Data Admissão] = @Data_Admissão, [Data Demissão] = @Data_Demissão, [Habilitado] = @Habilitado, [Observação] = @Observação, [Comissão] = @Comissão, [Tablita] = @Tablita, [DDD] = @DDD, [Perfil] = @Perfil, [Repique] = @Repique, [Complemento] = @Complemento, [Agente] = @Agente WHERE [Código Funcionário] = @Código_Funcionário AND [Loja] = @Loja AND [Numero] = @Numero
+UPDATE [Funcionários] SET [Nome Funcionário] = @Nome_Funcionário, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [Telefone] = @Telefone, [Carteira Profissional] = @Carteira_Profissional, [CPF] = @CPF, [Setor] = @Setor, [Cargo] = @Cargo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Data Admissão] = @Data_Admissão, [Data Demissão] = @Data_Demissão, [Habilitado] = @Habilitado, [Observação] = @Observação, [Comissão] = @Comissão, [Tablita] = @Tablita, [Mão Touch Screen] = @Mão_Touch_Screen, [DDD] = @DDD, [Perfil] = @Perfil, [Repique] = @Repique, [Complemento] = @Complemento, [Agente] = @Agente WHERE [Código Funcionário] = @Código_Funcionário AND [Loja] = @Loja AND [Numero] = @Numero
 GO
 CREATE PROCEDURE [Funcionarios_Verifica_Codigo_Existente]
 @Código_Funcionário int = NULL,
@@ -9050,7 +9300,7 @@ AS
 SELECT * FROM [Funcionários Acesso] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário)
 GO
 CREATE PROCEDURE [FuncionariosAcessoInsert]
-@p1 varchar(255) = NULL,
+@Codigo decimal(18,4) = NULL,
 @Tela varchar(255) = NULL,
 @Modulo varchar(255) = NULL,
 @Incluir bit = NULL,
@@ -9067,7 +9317,7 @@ AS
 SELECT * FROM [Funcionários Acesso]
 GO
 CREATE PROCEDURE [FuncionariosAcessoLojaInsert]
-@p1 varchar(255) = NULL,
+@p1 decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Funcionários Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
@@ -9077,7 +9327,7 @@ AS
 SELECT * FROM [Funcionarios Cadastro Telas]
 GO
 CREATE PROCEDURE [GECF_Comandos_Insert]
-@p1 varchar(255) = NULL,
+@Nsu decimal(18,4) = NULL,
 @NumeroCodigo varchar(255) = NULL,
 @DayHour datetime = NULL,
 @Servidor varchar(255) = NULL,
@@ -9094,10 +9344,10 @@ CREATE PROCEDURE [GECF_Comandos_Insert]
 @guidVendaGravar varchar(255) = NULL,
 @tefPorDll bit = NULL
 AS
-INSERT INTO [G-ECF Comandos] ([Nº Cupom], [Finalizado]) VALUES (@Nº_Cupom, @Finalizado)
+INSERT INTO [G-ECF Comandos] ([Nsu], [Nº Cupom], [Finalizado]) VALUES (@Nsu, @Nº_Cupom, @Finalizado)
 GO
 CREATE PROCEDURE [GECF_Dados_Insert]
-@p1 varchar(255) = NULL,
+@arzNSU decimal(18,4) = NULL,
 @vlrValor decimal(18,4) = NULL,
 @Codigo decimal(18,4) = NULL,
 @Código_Produto float = NULL,
@@ -9119,7 +9369,7 @@ AS
 INSERT INTO [G-ECF Dados] ([Código Produto]) VALUES (@Código_Produto)
 GO
 CREATE PROCEDURE [GECF_Pagamentos_Insert]
-@p1 varchar(255) = NULL,
+@Nsu decimal(18,4) = NULL,
 @vlrDinheiro decimal(18,4) = NULL,
 @vlrCheque decimal(18,4) = NULL,
 @vlrCartao decimal(18,4) = NULL,
@@ -9134,7 +9384,7 @@ CREATE PROCEDURE [GECF_Pagamentos_Insert]
 @vlrMesa decimal(18,4) = NULL,
 @TextoROD varchar(255) = NULL
 AS
-INSERT INTO [G-ECF Pagamentos] ([Acrescimo], [CPF]) VALUES (@Acrescimo, @CPF)
+INSERT INTO [G-ECF Pagamentos] ([Nsu], [Acrescimo], [CPF]) VALUES (@Nsu, @Acrescimo, @CPF)
 GO
 CREATE PROCEDURE [Gera_Cartoes_Encerra_Pedido]
 AS
@@ -9158,7 +9408,7 @@ AS
 SELECT * FROM [Adicionais] WHERE (@Contador IS NULL OR [Contador] = @Contador)
 GO
 CREATE PROCEDURE [Giro_Mesas_Inserir]
-@p1 varchar(255) = NULL,
+@Loja decimal(18,4) = NULL,
 @Data_Caixa datetime = NULL,
 @Periodo decimal(18,4) = NULL,
 @Caixa decimal(18,4) = NULL,
@@ -9180,10 +9430,25 @@ AS
 DELETE FROM [Grupo Subgrupo] WHERE [Código] = @Código
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Grupo Subgrupo]
+GO
+CREATE PROCEDURE [Grupo_Subgrupo_Inserir_Registro]
+@stringSQLInsert varchar(255) = NULL,
+@FERRAMENTAS varchar(255) = NULL,
+@tabelaConsulta varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@C_Texto varchar(255) = NULL,
+@NewGuid varchar(255) = NULL,
+@tabelaConsulta2 varchar(255) = NULL,
+@p8 varchar(255) = NULL,
+@p9 bit = NULL,
+@p10 decimal(18,4) = NULL,
+@p11 bit = NULL
+AS
+INSERT INTO [Grupo Subgrupo] ([Data Atualização]) VALUES (@Data_Atualização)
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Seleciona_Registro]
 @Código int = NULL,
@@ -9198,22 +9463,22 @@ AS
 SELECT * FROM [Grupo Subgrupo] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Update_Registro]
-@p1 varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
-@p3 datetime = NULL,
+@Descrição varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
 @Grupo varchar(255) = NULL,
 @SUBGRUPO varchar(255) = NULL,
 @Código int = NULL,
 @Loja int = NULL,
 @Exibir bit = NULL,
 @Ordem int = NULL,
-@Pedido_Completo decimal(18,4) = NULL,
+@Pedido_Completo bit = NULL,
 @CodigoFase int = NULL
 AS
-UPDATE [Grupo Subgrupo] SET [Grupo] = @Grupo, [Ordem] = @Ordem, [Pedido Completo] = @Pedido_Completo WHERE [Código] = @Código AND [Loja] = @Loja AND [CodigoFase] = @CodigoFase
+UPDATE [Grupo Subgrupo] SET [Descrição] = @Descrição, [Operador] = @Operador, [Data Atualização] = @Data_Atualização, [Grupo] = @Grupo, [Ordem] = @Ordem, [Pedido Completo] = @Pedido_Completo WHERE [Código] = @Código AND [Loja] = @Loja AND [CodigoFase] = @CodigoFase
 GO
 CREATE PROCEDURE [Imprime_Monitor_Insert]
-@p1 varchar(255) = NULL,
+@item_Codigo int = NULL,
 @item_Produto varchar(255) = NULL,
 @item_Quantidade decimal(18,4) = NULL,
 @item_Condimento varchar(255) = NULL,
@@ -9232,14 +9497,14 @@ CREATE PROCEDURE [Imprime_Monitor_Insert]
 @item_Cancelado bit = NULL,
 @guid_Venda_Gravar varchar(255) = NULL
 AS
-INSERT INTO [Imprime Monitor] ([item Produto], [item Quantidade], [item Condimento], [Cupom Balcao], [Quantidade Produzida], [item Local], [item Apagado], [m Esa], [Entregar Mesa], [Cupom Entrega], [Retirada Balcao], [Nome Balcao], [item Um3], [item Count], [Frm Venda], [item Cancelado], [guid Venda Gravar]) VALUES (@item_Produto, @item_Quantidade, @item_Condimento, @Cupom_Balcao, @Quantidade_Produzida, @item_Local, @item_Apagado, @m_Esa, @Entregar_Mesa, @Cupom_Entrega, @Retirada_Balcao, @Nome_Balcao, @item_Um3, @item_Count, @Frm_Venda, @item_Cancelado, @guid_Venda_Gravar)
+INSERT INTO [Imprime Monitor] ([item Codigo], [item Produto], [item Quantidade], [item Condimento], [Cupom Balcao], [Quantidade Produzida], [item Local], [item Apagado], [m Esa], [Entregar Mesa], [Cupom Entrega], [Retirada Balcao], [Nome Balcao], [item Um3], [item Count], [Frm Venda], [item Cancelado], [guid Venda Gravar]) VALUES (@item_Codigo, @item_Produto, @item_Quantidade, @item_Condimento, @Cupom_Balcao, @Quantidade_Produzida, @item_Local, @item_Apagado, @m_Esa, @Entregar_Mesa, @Cupom_Entrega, @Retirada_Balcao, @Nome_Balcao, @item_Um3, @item_Count, @Frm_Venda, @item_Cancelado, @guid_Venda_Gravar)
 GO
 CREATE PROCEDURE [Imprime_Monitor_Select]
 AS
 SELECT * FROM [Imprime Monitor]
 GO
 CREATE PROCEDURE [Imprime_Monitor_Select_Produtos]
-@p1 varchar(255) = NULL,
+@m_Esa decimal(18,4) = NULL,
 @terminal int = NULL,
 @View_Setor_BAR varchar(255) = NULL,
 @View_Setor_COPA varchar(255) = NULL,
@@ -9262,13 +9527,13 @@ AS
 SELECT * FROM [Imprime Monitor] WHERE (@loja IS NULL OR [loja] = @loja)
 GO
 CREATE PROCEDURE [Imprime_Monitor_Update]
-@p1 varchar(255) = NULL,
+@codigo float = NULL,
 @produto varchar(255) = NULL,
 @observação varchar(255) = NULL,
 @deleta bit = NULL,
 @contador int = NULL
 AS
-UPDATE [Imprime Monitor] SET [produto] = @produto, [observação] = @observação, [deleta] = @deleta WHERE [contador] = @contador
+UPDATE [Imprime Monitor] SET [produto] = @produto, [observação] = @observação, [deleta] = @deleta WHERE [codigo] = @codigo AND [contador] = @contador
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Carrega_Grade]
 AS
@@ -9281,14 +9546,14 @@ AS
 DELETE FROM [IntegracaoPedidosOnline] WHERE [Loja] = @Loja
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Filtra_Grade_Numerico]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [IntegracaoPedidosOnline] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Inserir_Registro]
-@p1 varchar(255) = NULL,
+@Codigo decimal(18,4) = NULL,
 @NomeIntegracao varchar(255) = NULL,
 @GerarContasAPagar bit = NULL,
 @TipoComissao varchar(255) = NULL,
@@ -9299,21 +9564,21 @@ CREATE PROCEDURE [IntegracaoPedidosOnline_Inserir_Registro]
 @null2 varchar(255) = NULL,
 @null3 varchar(255) = NULL,
 @null4 varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @Loja int = NULL,
 @Plano1 varchar(255) = NULL,
 @Plano2 varchar(255) = NULL
 AS
-INSERT INTO [IntegracaoPedidosOnline] ([NomeIntegracao], [GerarContasAPagar], [TipoComissao], [Comissao], [DiaMesFechamentoFatura], [DiaMesVencimento], [Loja]) VALUES (@NomeIntegracao, @GerarContasAPagar, @TipoComissao, @Comissao, @DiaMesFechamentoFatura, @DiaMesVencimento, @Loja)
+INSERT INTO [IntegracaoPedidosOnline] ([NomeIntegracao], [GerarContasAPagar], [TipoComissao], [Comissao], [DiaMesFechamentoFatura], [DiaMesVencimento], [Operador], [Loja]) VALUES (@NomeIntegracao, @GerarContasAPagar, @TipoComissao, @Comissao, @DiaMesFechamentoFatura, @DiaMesVencimento, @Operador, @Loja)
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Seleciona_Registro]
-@p1 varchar(255) = NULL,
+@Codigo decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [IntegracaoPedidosOnline] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Update_Registro]
-@p1 varchar(255) = NULL,
+@Codigo decimal(18,4) = NULL,
 @NomeIntegracao varchar(255) = NULL,
 @GerarContasAPagar bit = NULL,
 @TipoComissao varchar(255) = NULL,
@@ -9324,19 +9589,19 @@ CREATE PROCEDURE [IntegracaoPedidosOnline_Update_Registro]
 @null2 varchar(255) = NULL,
 @null3 varchar(255) = NULL,
 @null4 varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @Loja int = NULL,
 @Plano1 varchar(255) = NULL,
 @Plano2 varchar(255) = NULL
 AS
-UPDATE [IntegracaoPedidosOnline] SET [NomeIntegracao] = @NomeIntegracao, [GerarContasAPagar] = @GerarContasAPagar, [TipoComissao] = @TipoComissao, [Comissao] = @Comissao, [DiaMesFechamentoFatura] = @DiaMesFechamentoFatura, [DiaMesVencimento] = @DiaMesVencimento WHERE [Loja] = @Loja
+UPDATE [IntegracaoPedidosOnline] SET [NomeIntegracao] = @NomeIntegracao, [GerarContasAPagar] = @GerarContasAPagar, [TipoComissao] = @TipoComissao, [Comissao] = @Comissao, [DiaMesFechamentoFatura] = @DiaMesFechamentoFatura, [DiaMesVencimento] = @DiaMesVencimento, [Operador] = @Operador WHERE [Loja] = @Loja
 GO
 CREATE PROCEDURE [Inventario_Fechamento_Carrega_Grade]
 AS
 SELECT * FROM [Inventario]
 GO
 CREATE PROCEDURE [Inventario_Insert]
-@p1 varchar(255) = NULL,
+@Código int = NULL,
 @Produto varchar(255) = NULL,
 @ContadaQTDE decimal(18,4) = NULL,
 @AtualQTDE decimal(18,4) = NULL,
@@ -9354,10 +9619,10 @@ CREATE PROCEDURE [Inventario_Insert]
 @Operacao2 datetime = NULL,
 @Unidade varchar(255) = NULL
 AS
-INSERT INTO [Inventario] ([Produto], [Valor], [Operador], [Loja], [Código Inventario], [Motivo], [Estoque], [Unidade]) VALUES (@Produto, @Valor, @Operador, @Loja, @Código_Inventario, @Motivo, @Estoque, @Unidade)
+INSERT INTO [Inventario] ([Código], [Produto], [Valor], [Operador], [Loja], [Código Inventario], [Motivo], [Estoque], [Unidade]) VALUES (@Código, @Produto, @Valor, @Operador, @Loja, @Código_Inventario, @Motivo, @Estoque, @Unidade)
 GO
 CREATE PROCEDURE [Inventario_Insert_contagem]
-@p1 varchar(255) = NULL,
+@Código int = NULL,
 @Produto varchar(255) = NULL,
 @ContadaQTDE decimal(18,4) = NULL,
 @AtualQTDE decimal(18,4) = NULL,
@@ -9376,11 +9641,11 @@ CREATE PROCEDURE [Inventario_Insert_contagem]
 @Unidade varchar(255) = NULL,
 @UNDCompra bit = NULL
 AS
-INSERT INTO [Inventario] ([Produto], [Valor], [Operador], [Loja], [Motivo], [Estoque], [Unidade]) VALUES (@Produto, @Valor, @Operador, @Loja, @Motivo, @Estoque, @Unidade)
+INSERT INTO [Inventario] ([Código], [Produto], [Valor], [Operador], [Loja], [Motivo], [Estoque], [Unidade]) VALUES (@Código, @Produto, @Valor, @Operador, @Loja, @Motivo, @Estoque, @Unidade)
 GO
 CREATE PROCEDURE [Inventario_Mensal_SPED]
-@data_ref datetime = NULL,
-@continua varchar(255) = NULL,
+@consultaSQL datetime = NULL,
+@consultaSQL2 varchar(255) = NULL,
 @CaixaNumero decimal(18,4) = NULL
 AS
 SELECT * FROM [Inventario]
@@ -9394,15 +9659,16 @@ CREATE PROCEDURE [ItensHappyHour_AtualizaDisponivel]
 @CodigoProduto varchar(255) = NULL,
 @flgEntradaSaida varchar(255) = NULL,
 @Qtde varchar(255) = NULL,
-@ContadorUnicoPai varchar(255) = NULL,
-@ContadorUnicoFilho varchar(255) = NULL,
+@ContadorUnicoPai int = NULL,
+@ContadorUnicoFilho int = NULL,
 @Mesa int = NULL
 AS
-SELECT * FROM [itenshappyhour] WHERE (@Mesa IS NULL OR [MESA] = @Mesa)
+SELECT * FROM [itenshappyhour] WHERE (@ContadorUnicoPai IS NULL OR [ContadorUnico] = @ContadorUnicoPai) AND (@ContadorUnicoFilho IS NULL OR [ContadorUnico] = @ContadorUnicoFilho) AND (@Mesa IS NULL OR [MESA] = @Mesa)
 GO
 CREATE PROCEDURE [ItensHappyHour_DeleteF8]
+@MESA int = NULL
 AS
-SELECT * FROM [itenshappyhour]
+SELECT * FROM [itenshappyhour] WHERE (@MESA IS NULL OR [MESA] = @MESA)
 GO
 CREATE PROCEDURE [ItensHappyHour_Select]
 @Mesa int = NULL,
@@ -9435,12 +9701,12 @@ AS
 SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Livro_Caixa_Compensar]
-@p1 varchar(255) = NULL,
+@Controle varchar(255) = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL,
 @Compensar bit = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Livro Caixa] WHERE (@Controle IS NULL OR [Controle] = @Controle) AND (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Livro_Caixa_Data_Maxima]
 @Código_Conta int = NULL,
@@ -9449,18 +9715,18 @@ AS
 SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Livro_Caixa_Deleta_Registro]
-@p1 varchar(255) = NULL,
+@Controle varchar(255) = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL,
-@Deletado decimal(18,4) = NULL,
+@Deletado bit = NULL,
 @OperadorDel varchar(255) = NULL,
 @DataDel datetime = NULL,
 @MotivoDel varchar(255) = NULL
 AS
-DELETE FROM [Livro Caixa] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [Deletado] = @Deletado
+DELETE FROM [Livro Caixa] WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [Deletado] = @Deletado
 GO
 CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Data]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @VData datetime = NULL,
 @VData2 datetime = NULL,
 @NomeConta decimal(18,4) = NULL,
@@ -9469,7 +9735,7 @@ AS
 SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Numero]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @NomeConta decimal(18,4) = NULL,
 @Loja int = NULL
@@ -9477,7 +9743,7 @@ AS
 SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @NomeConta decimal(18,4) = NULL,
 @Loja int = NULL
@@ -9485,7 +9751,7 @@ AS
 SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Livro_Caixa_Inserir]
-@p1 varchar(255) = NULL,
+@Controle varchar(255) = NULL,
 @Lancamento varchar(255) = NULL,
 @Emissao datetime = NULL,
 @Entrada decimal(18,4) = NULL,
@@ -9505,24 +9771,24 @@ CREATE PROCEDURE [Livro_Caixa_Inserir]
 @DescricaoContabil varchar(255) = NULL,
 @Loja int = NULL,
 @PlanoContas1 varchar(255) = NULL,
-@PlanoContas2 varchar(255) = NULL,
+@Plano_de_Contas2 varchar(255) = NULL,
 @Código_Barras float = NULL,
-@Compensado decimal(18,4) = NULL,
+@Compensado bit = NULL,
 @Valor_Original decimal(18,4) = NULL,
 @Fornecedor varchar(255) = NULL,
 @Transfere varchar(255) = NULL,
-@Controle varchar(255) = NULL,
+@Controle2 decimal(18,4) = NULL,
 @N_Controle_Recebimento int = NULL,
 @Automático varchar(255) = NULL,
 @Multiplo bit = NULL,
 @NGuid varchar(255) = NULL,
 @p32 datetime = NULL,
-@EmissaoNovo datetime = NULL
+@Data_Emissao_Novo datetime = NULL
 AS
-INSERT INTO [Livro Caixa] ([Entrada], [Saida], [Saldo], [Cheque], [Número Documento], [Código Conta], [Histórico1], [Histórico2], [Histórico3], [Loja], [Código Barras], [Compensado], [Valor Original], [Fornecedor], [Transfere], [N Controle Recebimento], [Automático]) VALUES (@Entrada, @Saida, @Saldo, @Cheque, @Número_Documento, @Código_Conta, @Histórico1, @Histórico2, @Histórico3, @Loja, @Código_Barras, @Compensado, @Valor_Original, @Fornecedor, @Transfere, @N_Controle_Recebimento, @Automático)
+INSERT INTO [Livro Caixa] ([Entrada], [Saida], [Saldo], [Cheque], [Número Documento], [Código Conta], [Histórico1], [Histórico2], [Histórico3], [Loja], [Plano de Contas2], [Código Barras], [Compensado], [Valor Original], [Fornecedor], [Transfere], [N Controle Recebimento], [Automático], [Data Emissao Novo]) VALUES (@Entrada, @Saida, @Saldo, @Cheque, @Número_Documento, @Código_Conta, @Histórico1, @Histórico2, @Histórico3, @Loja, @Plano_de_Contas2, @Código_Barras, @Compensado, @Valor_Original, @Fornecedor, @Transfere, @N_Controle_Recebimento, @Automático, @Data_Emissao_Novo)
 GO
 CREATE PROCEDURE [Livro_Caixa_Recalcula_Saldo]
-@p1 varchar(255) = NULL,
+@Retorno1 datetime = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL,
 @ValorDiferenca decimal(18,4) = NULL
@@ -9534,11 +9800,11 @@ AS
 SELECT * FROM [Livro Caixa]
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Registro]
-@p1 varchar(255) = NULL,
+@Controle varchar(255) = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Livro Caixa] WHERE (@Controle IS NULL OR [Controle] = @Controle) AND (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Registro_Maximo]
 @NomeConta decimal(18,4) = NULL,
@@ -9547,10 +9813,10 @@ AS
 SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Saldo]
-@p1 varchar(255) = NULL,
+@Código_Conta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Saldo_Limite_Entrada_Saida]
 @NomeConta decimal(18,4) = NULL
@@ -9558,7 +9824,7 @@ AS
 SELECT * FROM [Livro Caixa]
 GO
 CREATE PROCEDURE [Livro_Caixa_Update]
-@p1 varchar(255) = NULL,
+@Controle varchar(255) = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL,
 @Data_Emissão datetime = NULL,
@@ -9576,15 +9842,15 @@ CREATE PROCEDURE [Livro_Caixa_Update]
 @CodigoContabil decimal(18,4) = NULL,
 @DescricaoContabil varchar(255) = NULL,
 @PlanoContas1 varchar(255) = NULL,
-@PlanoContas2 varchar(255) = NULL,
+@Plano_de_Contas2 varchar(255) = NULL,
 @Código_Barras float = NULL,
-@Compensado decimal(18,4) = NULL,
+@Compensado bit = NULL,
 @Valor_Original decimal(18,4) = NULL,
 @Fornecedor varchar(255) = NULL,
 @p24 datetime = NULL,
 @EmissaoNova datetime = NULL
 AS
-UPDATE [Livro Caixa] SET [Data Emissão] = @Data_Emissão, [Entrada] = @Entrada, [Saida] = @Saida, [Cheque] = @Cheque, [Histórico1] = @Histórico1, [Histórico2] = @Histórico2, [Histórico3] = @Histórico3, [Compensado] = @Compensado, [Valor Original] = @Valor_Original, [Fornecedor] = @Fornecedor WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [Número Documento] = @Número_Documento AND [Código Barras] = @Código_Barras
+UPDATE [Livro Caixa] SET [Data Emissão] = @Data_Emissão, [Entrada] = @Entrada, [Saida] = @Saida, [Cheque] = @Cheque, [Histórico1] = @Histórico1, [Histórico2] = @Histórico2, [Histórico3] = @Histórico3, [Plano de Contas2] = @Plano_de_Contas2, [Compensado] = @Compensado, [Valor Original] = @Valor_Original, [Fornecedor] = @Fornecedor WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [Número Documento] = @Número_Documento AND [Código Barras] = @Código_Barras
 GO
 CREATE PROCEDURE [Livro_Caixa_Verifica_Automatico]
 @Controle varchar(255) = NULL,
@@ -9594,14 +9860,14 @@ AS
 SELECT * FROM [Livro Caixa] WHERE (@Controle IS NULL OR [Controle] = @Controle) AND (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Livro_Caixa_Verifica_Data_Superior]
-@p1 varchar(255) = NULL,
+@Código_Conta int = NULL,
 @Loja int = NULL,
 @Atual datetime = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [LivrosFiscais_Insert]
-@p1 varchar(255) = NULL,
+@DiaMes datetime = NULL,
 @p2 varchar(255) = NULL,
 @NumeroCaixa varchar(255) = NULL,
 @Space varchar(255) = NULL,
@@ -9675,27 +9941,27 @@ AS
 DELETE FROM [Lojas]
 GO
 CREATE PROCEDURE [Lojas_Filtra_Grade_Codigo]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL
 AS
 SELECT * FROM [Lojas]
 GO
 CREATE PROCEDURE [Lojas_Filtra_Grade_Numerico]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Lojas]
 GO
 CREATE PROCEDURE [Lojas_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Lojas]
 GO
 CREATE PROCEDURE [Lojas_Inserir_Registro_01_24]
-@p1 varchar(255) = NULL,
+@Loja int = NULL,
 @NOME_LOJA varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @Taxa_Franquia varchar(255) = NULL,
 @Taxa_Propaganda varchar(255) = NULL,
 @Endereço varchar(255) = NULL,
@@ -9729,11 +9995,11 @@ CREATE PROCEDURE [Lojas_Inserir_Registro_01_24]
 @MODELO varchar(255) = NULL,
 @AREA varchar(255) = NULL,
 @Contabilista varchar(255) = NULL,
-@NFe_Num_Serie varchar(255) = NULL,
+@Num_NFe_Atual varchar(255) = NULL,
 @NFe_Num_Atual_NF varchar(255) = NULL,
 @x01cbNFe_Certificado varchar(255) = NULL
 AS
-INSERT INTO [Lojas] ([NOME LOJA], [Taxa Franquia], [Taxa Propaganda], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [CNPJ], [Contato], [E-mail], [Observação], [Numero], [Complemento], [Razão Social], [Ambiente], [Metragem], [Data Abertura], [Vencimento Contrato], [usa_fli], [MODELO], [AREA]) VALUES (@NOME_LOJA, @Taxa_Franquia, @Taxa_Propaganda, @Endereço, @Bairro, @Cidade, @Estado, @CEP, @DDI, @País, @DDD, @Telefone, @Fax, @CNPJ, @Contato, @E_mail, @Observação, @Numero, @Complemento, @Razão_Social, @Ambiente, @Metragem, @Data_Abertura, @Vencimento_Contrato, @usa_fli, @MODELO, @AREA)
+INSERT INTO [Lojas] ([Loja], [NOME LOJA], [Operador], [Taxa Franquia], [Taxa Propaganda], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [CNPJ], [Contato], [E-mail], [Observação], [Numero], [Complemento], [Razão Social], [Ambiente], [Metragem], [Data Abertura], [Vencimento Contrato], [usa_fli], [MODELO], [AREA], [Num_NFe_Atual]) VALUES (@Loja, @NOME_LOJA, @Operador, @Taxa_Franquia, @Taxa_Propaganda, @Endereço, @Bairro, @Cidade, @Estado, @CEP, @DDI, @País, @DDD, @Telefone, @Fax, @CNPJ, @Contato, @E_mail, @Observação, @Numero, @Complemento, @Razão_Social, @Ambiente, @Metragem, @Data_Abertura, @Vencimento_Contrato, @usa_fli, @MODELO, @AREA, @Num_NFe_Atual)
 GO
 CREATE PROCEDURE [LOJAS_Listar]
 @Código_Loja int = NULL
@@ -9750,10 +10016,10 @@ AS
 SELECT * FROM [Lojas]
 GO
 CREATE PROCEDURE [Lojas_Update_Registro_01_24]
-@p1 varchar(255) = NULL,
+@Loja int = NULL,
 @NOME_LOJA varchar(255) = NULL,
-@p3 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @Taxa_Franquia varchar(255) = NULL,
 @Taxa_Propaganda varchar(255) = NULL,
 @Endereço varchar(255) = NULL,
@@ -9787,11 +10053,11 @@ CREATE PROCEDURE [Lojas_Update_Registro_01_24]
 @MODELO varchar(255) = NULL,
 @AREA varchar(255) = NULL,
 @Contabilista varchar(255) = NULL,
-@NFe_Num_Serie varchar(255) = NULL,
+@Num_NFe_Atual varchar(255) = NULL,
 @NFe_Num_Atual_NF varchar(255) = NULL,
 @NFe_Certificado varchar(255) = NULL
 AS
-UPDATE [Lojas] SET [NOME LOJA] = @NOME_LOJA, [Taxa Franquia] = @Taxa_Franquia, [Taxa Propaganda] = @Taxa_Propaganda, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @País, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [CNPJ] = @CNPJ, [Contato] = @Contato, [E-mail] = @E_mail, [Observação] = @Observação, [Complemento] = @Complemento, [Razão Social] = @Razão_Social, [Ambiente] = @Ambiente, [Metragem] = @Metragem, [Data Abertura] = @Data_Abertura, [Vencimento Contrato] = @Vencimento_Contrato, [usa_fli] = @usa_fli, [MODELO] = @MODELO, [AREA] = @AREA WHERE [Numero] = @Numero
+UPDATE [Lojas] SET [NOME LOJA] = @NOME_LOJA, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Taxa Franquia] = @Taxa_Franquia, [Taxa Propaganda] = @Taxa_Propaganda, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @País, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [CNPJ] = @CNPJ, [Contato] = @Contato, [E-mail] = @E_mail, [Observação] = @Observação, [Complemento] = @Complemento, [Razão Social] = @Razão_Social, [Ambiente] = @Ambiente, [Metragem] = @Metragem, [Data Abertura] = @Data_Abertura, [Vencimento Contrato] = @Vencimento_Contrato, [usa_fli] = @usa_fli, [MODELO] = @MODELO, [AREA] = @AREA, [Num_NFe_Atual] = @Num_NFe_Atual WHERE [Loja] = @Loja AND [Numero] = @Numero
 GO
 CREATE PROCEDURE [Lojas_Verifica_Codigo_Existente]
 @Loja int = NULL
@@ -9807,7 +10073,7 @@ AS
 DELETE FROM [Mapa Resumo]
 GO
 CREATE PROCEDURE [Mapa_Resumo_Filter]
-@p1 varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @p3 varchar(255) = NULL,
 @p4 varchar(255) = NULL,
@@ -9816,16 +10082,16 @@ AS
 SELECT * FROM [Mapa Resumo] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [Mapa_Resumo_Insert]
-@p1 varchar(255) = NULL,
+@ConfigDiaECF datetime = NULL,
 @Nº_Serie_ECF varchar(255) = NULL,
 @MF_Adicional varchar(255) = NULL,
 @Tipo_ECF int = NULL,
 @Marca_ECF varchar(255) = NULL,
 @Modelo_ECF varchar(255) = NULL,
-@VersaoSB varchar(255) = NULL,
+@Versao_do_SB int = NULL,
 @HoraSB varchar(255) = NULL
 AS
-INSERT INTO [Mapa Resumo] ([Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF]) VALUES (@Nº_Serie_ECF, @MF_Adicional, @Tipo_ECF, @Marca_ECF, @Modelo_ECF)
+INSERT INTO [Mapa Resumo] ([Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB]) VALUES (@Nº_Serie_ECF, @MF_Adicional, @Tipo_ECF, @Marca_ECF, @Modelo_ECF, @Versao_do_SB)
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select]
 AS
@@ -9836,6 +10102,100 @@ CREATE PROCEDURE [Mapa_Resumo_Select_Um]
 @p2 bit = NULL
 AS
 SELECT * FROM [Mapa Resumo]
+GO
+CREATE PROCEDURE [Mapa_Resumo_Update]
+@ID int = NULL,
+@Data_Movimento datetime = NULL,
+@Nº_Serie_ECF varchar(255) = NULL,
+@p4 varchar(255) = NULL,
+@Tipo_ECF int = NULL,
+@Marca_ECF varchar(255) = NULL,
+@Modelo_ECF varchar(255) = NULL,
+@VersaoSoftwareBasico varchar(255) = NULL,
+@DataSoftwareBasico datetime = NULL,
+@NumeroECF decimal(18,4) = NULL,
+@Nº_Ordem_Usuario int = NULL,
+@CRZ int = NULL,
+@COO int = NULL,
+@CRO int = NULL,
+@Data_Hora_Emissao_Z datetime = NULL,
+@Venda_Bruta varchar(255) = NULL,
+@Totalizador_Geral decimal(18,4) = NULL,
+@TP_01 varchar(255) = NULL,
+@TP_02 varchar(255) = NULL,
+@TP_03 varchar(255) = NULL,
+@TP_04 varchar(255) = NULL,
+@TP_05 varchar(255) = NULL,
+@TP_06 varchar(255) = NULL,
+@TP_07 varchar(255) = NULL,
+@TP_08 varchar(255) = NULL,
+@TP_09 varchar(255) = NULL,
+@TP_10 varchar(255) = NULL,
+@TP_11 varchar(255) = NULL,
+@TP_12 varchar(255) = NULL,
+@TP_13 varchar(255) = NULL,
+@TP_14 varchar(255) = NULL,
+@TP_15 varchar(255) = NULL,
+@TP_16 varchar(255) = NULL,
+@TP01 varchar(255) = NULL,
+@TP02 varchar(255) = NULL,
+@TP03 varchar(255) = NULL,
+@TP04 varchar(255) = NULL,
+@TP05 varchar(255) = NULL,
+@TP06 varchar(255) = NULL,
+@TP07 varchar(255) = NULL,
+@TP08 varchar(255) = NULL,
+@TP09 varchar(255) = NULL,
+@TP10 varchar(255) = NULL,
+@TP11 varchar(255) = NULL,
+@TP12 varchar(255) = NULL,
+@TP13 varchar(255) = NULL,
+@TP14 varchar(255) = NULL,
+@TP15 varchar(255) = NULL,
+@TP16 varchar(255) = NULL,
+@CalculoBaseTP01 decimal(18,4) = NULL,
+@CalculoBaseTP02 decimal(18,4) = NULL,
+@CalculoBaseTP03 decimal(18,4) = NULL,
+@CalculoBaseTP04 decimal(18,4) = NULL,
+@CalculoBaseTP05 decimal(18,4) = NULL,
+@CalculoBaseTP06 decimal(18,4) = NULL,
+@CalculoBaseTP07 decimal(18,4) = NULL,
+@CalculoBaseTP08 decimal(18,4) = NULL,
+@CalculoBaseTP09 decimal(18,4) = NULL,
+@CalculoBaseTP10 decimal(18,4) = NULL,
+@CalculoBaseTP11 decimal(18,4) = NULL,
+@CalculoBaseTP12 decimal(18,4) = NULL,
+@CalculoBaseTP13 decimal(18,4) = NULL,
+@CalculoBaseTP14 decimal(18,4) = NULL,
+@CalculoBaseTP15 decimal(18,4) = NULL,
+@CalculoBaseTP16 decimal(18,4) = NULL,
+@NumeroCaixa decimal(18,4) = NULL,
+@Totalizador_de_Insencao_de_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Nao_Incidencia_de_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Substituicao_Tributaria_de_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Insencao_de_ISSQN decimal(18,4) = NULL,
+@Totalizador_de_Nao_Incidencia_de_ISSQN decimal(18,4) = NULL,
+@Totalizador_de_Substituicao_Tributaria_de_ISSQN decimal(18,4) = NULL,
+@TotalizadorDescontoICMS decimal(18,4) = NULL,
+@TotalizadorDescontoISSQN decimal(18,4) = NULL,
+@Totalizador_de_Acrescimos_em_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Acrescimos_em_ISSQN decimal(18,4) = NULL,
+@TotalizadorCancelamentoICMS decimal(18,4) = NULL,
+@TotalizadorCancelamentoISSQN decimal(18,4) = NULL,
+@p79 varchar(255) = NULL,
+@p80 varchar(255) = NULL,
+@Totalizador_de_Sangria decimal(18,4) = NULL,
+@Totalizador_de_Suprimento decimal(18,4) = NULL,
+@p83 varchar(255) = NULL,
+@p84 varchar(255) = NULL,
+@p85 varchar(255) = NULL,
+@p86 varchar(255) = NULL,
+@p87 varchar(255) = NULL,
+@p88 varchar(255) = NULL,
+@s varchar(255) = NULL,
+@Venda_Líquida varchar(255) = NULL
+AS
+UPDATE [Mapa Resumo] SET [Data Movimento] = @Data_Movimento, [Tipo ECF] = @Tipo_ECF, [Marca ECF] = @Marca_ECF, [Modelo ECF] = @Modelo_ECF, [CRZ] = @CRZ, [COO] = @COO, [CRO] = @CRO, [Data/Hora Emissao Z] = @Data_Hora_Emissao_Z, [Venda Bruta] = @Venda_Bruta, [Totalizador Geral] = @Totalizador_Geral, [TP 01] = @TP_01, [TP 02] = @TP_02, [TP 03] = @TP_03, [TP 04] = @TP_04, [TP 05] = @TP_05, [TP 06] = @TP_06, [TP 07] = @TP_07, [TP 08] = @TP_08, [TP 09] = @TP_09, [TP 10] = @TP_10, [TP 11] = @TP_11, [TP 12] = @TP_12, [TP 13] = @TP_13, [TP 14] = @TP_14, [TP 15] = @TP_15, [TP 16] = @TP_16, [Totalizador de Insencao de ICMS] = @Totalizador_de_Insencao_de_ICMS, [Totalizador de Nao Incidencia de ICMS] = @Totalizador_de_Nao_Incidencia_de_ICMS, [Totalizador de Substituicao Tributaria de ICMS] = @Totalizador_de_Substituicao_Tributaria_de_ICMS, [Totalizador de Insencao de ISSQN] = @Totalizador_de_Insencao_de_ISSQN, [Totalizador de Nao Incidencia de ISSQN] = @Totalizador_de_Nao_Incidencia_de_ISSQN, [Totalizador de Substituicao Tributaria de ISSQN] = @Totalizador_de_Substituicao_Tributaria_de_ISSQN, [Totalizador de Acrescimos em ICMS] = @Totalizador_de_Acrescimos_em_ICMS, [Totalizador de Acrescimos em ISSQN] = @Totalizador_de_Acrescimos_em_ISSQN, [Totalizador de Sangria] = @Totalizador_de_Sangria, [Totalizador de Suprimento] = @Totalizador_de_Suprimento, [Venda Líquida] = @Venda_Líquida WHERE [ID] = @ID AND [Nº Serie ECF] = @Nº_Serie_ECF AND [Nº Ordem Usuario] = @Nº_Ordem_Usuario
 GO
 CREATE PROCEDURE [MapaMesaSelecionaUltimoPedido]
 AS
@@ -9906,10 +10266,17 @@ AS
 DELETE FROM [Modelo_Loja] WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Modelo_Loja_Filtra_Grade]
-@p1 varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Modelo_Loja]
+GO
+CREATE PROCEDURE [Modelo_Loja_Insert]
+@Nome varchar(255) = NULL,
+@Desc varchar(255) = NULL,
+@Operador varchar(255) = NULL
+AS
+INSERT INTO [Modelo_Loja] ([Operador]) VALUES (@Operador)
 GO
 CREATE PROCEDURE [Modelo_Loja_Seleciona_Modelo]
 AS
@@ -9927,6 +10294,14 @@ GO
 CREATE PROCEDURE [MODELO_LOJA_SELECT]
 AS
 SELECT * FROM [Modelo_Loja]
+GO
+CREATE PROCEDURE [Modelo_Loja_Update]
+@Codigo int = NULL,
+@Nome varchar(255) = NULL,
+@Desc varchar(255) = NULL,
+@Operador varchar(255) = NULL
+AS
+UPDATE [Modelo_Loja] SET [Operador] = @Operador WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Modo_Preparo_Insert]
 @CodigoComposto decimal(18,4) = NULL,
@@ -9957,26 +10332,41 @@ AS
 DELETE FROM [Motivos Cancelamento] WHERE [Código Cancelamento] = @Código_Cancelamento
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Filtra_Grade_Numerico]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL
 AS
 SELECT * FROM [Motivos Cancelamento]
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Motivos Cancelamento]
 GO
-CREATE PROCEDURE [Motivos_Cancelamento_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL
+CREATE PROCEDURE [Motivos_Cancelamento_Inserir_Registro]
+@NomeMotivo varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@GUID varchar(255) = NULL
 AS
-SELECT * FROM [Motivos Cancelamento]
+INSERT INTO [Motivos Cancelamento] ([Operador]) VALUES (@Operador)
+GO
+CREATE PROCEDURE [Motivos_Cancelamento_Seleciona_Registro]
+@Código_Cancelamento int = NULL
+AS
+SELECT * FROM [Motivos Cancelamento] WHERE (@Código_Cancelamento IS NULL OR [Código Cancelamento] = @Código_Cancelamento)
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL
+@Código_Cancelamento int = NULL
 AS
-SELECT * FROM [Motivos Cancelamento]
+SELECT * FROM [Motivos Cancelamento] WHERE (@Código_Cancelamento IS NULL OR [Código Cancelamento] = @Código_Cancelamento)
+GO
+CREATE PROCEDURE [Motivos_Cancelamento_Update_Registro]
+@NomeMotivo varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Código_Cancelamento int = NULL
+AS
+UPDATE [Motivos Cancelamento] SET [Operador] = @Operador, [Data Atualização] = @Data_Atualização WHERE [Código Cancelamento] = @Código_Cancelamento
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Carrega_Grade]
 AS
@@ -9987,19 +10377,19 @@ AS
 DELETE FROM [Motivos Pontos Franquia]
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Filtra_Grade_Numero]
-@c_Box_Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @Busca_Rapida decimal(18,4) = NULL
 AS
 SELECT * FROM [Motivos Pontos Franquia]
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Filtra_Grade_Texto]
-@c_Box_Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @Busca_Rapida decimal(18,4) = NULL
 AS
 SELECT * FROM [Motivos Pontos Franquia]
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Inserir_Registro]
-@p1 varchar(255) = NULL,
+@p1 datetime = NULL,
 @Config_Usuario_Nome varchar(255) = NULL,
 @Nome_Motivo varchar(255) = NULL,
 @Qtde_Pontos decimal(18,4) = NULL
@@ -10012,12 +10402,21 @@ CREATE PROCEDURE [Motivos_Pontos_Franquia_Seleciona_Registro]
 AS
 SELECT * FROM [Motivos Pontos Franquia] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
 GO
+CREATE PROCEDURE [Motivos_Pontos_Franquia_Update_Registro]
+@Código_Motivo int = NULL,
+@p2 datetime = NULL,
+@Config_Usuario_Nome varchar(255) = NULL,
+@Nome_Motivo varchar(255) = NULL,
+@Qtde_Pontos decimal(18,4) = NULL
+AS
+UPDATE [Motivos Pontos Franquia] SET [Config Usuario Nome] = @Config_Usuario_Nome, [Nome Motivo] = @Nome_Motivo, [Qtde Pontos] = @Qtde_Pontos WHERE [Código Motivo] = @Código_Motivo
+GO
 CREATE PROCEDURE [Movimentacao_Cancela_F8]
-@p1 varchar(255) = NULL,
+@MESA int = NULL,
 @Terminal int = NULL,
 @p3 bit = NULL
 AS
-SELECT * FROM [Movimentação]
+SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
 GO
 CREATE PROCEDURE [Movimentacao_Desencerra_Pedido]
 @p1 decimal(18,4) = NULL,
@@ -10078,7 +10477,7 @@ AS
 SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
 GO
 CREATE PROCEDURE [MovimentaçãoSelecionaProdutoLista]
-@p1 varchar(255) = NULL,
+@Auxiliar decimal(18,4) = NULL,
 @p2 decimal(18,4) = NULL,
 @loja int = NULL
 AS
@@ -10113,13 +10512,13 @@ SELECT * FROM [NFe] WHERE (@CodigoCliente IS NULL OR [Código Cliente] = @Codigo
 GO
 CREATE PROCEDURE [NFE_ObterItensCompletosCuponsParaReferenciar]
 @NumeroCupom varchar(255) = NULL,
-@DataMovimento varchar(255) = NULL
+@DataMovimento datetime = NULL
 AS
 SELECT * FROM [NFe]
 GO
 CREATE PROCEDURE [NFE_ObterItensCuponsParaReferenciar]
 @NumeroCupom varchar(255) = NULL,
-@DataMovimento varchar(255) = NULL
+@DataMovimento datetime = NULL
 AS
 SELECT * FROM [NFe]
 GO
@@ -10147,6 +10546,7 @@ AS
 SELECT * FROM [Observações]
 GO
 CREATE PROCEDURE [Observacoes_Carrega_Grade_Subgrupos]
+@Código_Observação int = NULL
 AS
 SELECT * FROM [Observações]
 GO
@@ -10159,33 +10559,54 @@ CREATE PROCEDURE [Observacoes_Carrega_Lista_Subgrupo]
 AS
 SELECT * FROM [Observações]
 GO
+CREATE PROCEDURE [Observacoes_Deleta_Subgrupo]
+@Código_Observação int = NULL,
+@p2 varchar(255) = NULL
+AS
+DELETE FROM [Observações] WHERE [Código Observação] = @Código_Observação
+GO
 CREATE PROCEDURE [Observacoes_Delete_Registro]
 @Código_Observação int = NULL
 AS
 DELETE FROM [Observações] WHERE [Código Observação] = @Código_Observação
 GO
 CREATE PROCEDURE [Observacoes_Filtra_Grade_Numerico]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL
 AS
 SELECT * FROM [Observações]
 GO
 CREATE PROCEDURE [Observacoes_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Observações]
 GO
+CREATE PROCEDURE [Observacoes_Inserir_Registro]
+@Código_Observação int = NULL,
+@NomeObservacao varchar(255) = NULL,
+@Operador varchar(255) = NULL
+AS
+INSERT INTO [Observações] ([Código Observação], [Operador]) VALUES (@Código_Observação, @Operador)
+GO
 CREATE PROCEDURE [Observacoes_Inserir_Subgrupo]
-@p1 varchar(255) = NULL,
+@Código_Observação int = NULL,
 @Subgrupo varchar(255) = NULL
 AS
-INSERT INTO [Observações] ([Subgrupo]) VALUES (@Subgrupo)
+INSERT INTO [Observações] ([Código Observação], [Subgrupo]) VALUES (@Código_Observação, @Subgrupo)
 GO
 CREATE PROCEDURE [Observacoes_Seleciona_Registo]
 @Código int = NULL
 AS
 SELECT * FROM [Observações] WHERE (@Código IS NULL OR [Código] = @Código)
+GO
+CREATE PROCEDURE [Observacoes_Update_Registro]
+@NomeObservacao varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Código_Observação int = NULL
+AS
+UPDATE [Observações] SET [Operador] = @Operador, [Data Atualização] = @Data_Atualização WHERE [Código Observação] = @Código_Observação
 GO
 CREATE PROCEDURE [Observacoes_Verifica_Codigo_Existente]
 @Código_Observação int = NULL
@@ -10193,13 +10614,13 @@ AS
 SELECT * FROM [Observações] WHERE (@Código_Observação IS NULL OR [Código Observação] = @Código_Observação)
 GO
 CREATE PROCEDURE [Observacoes_Verifica_Subgrupo_Cadastrado]
-@p1 varchar(255) = NULL,
+@Código_Observação int = NULL,
 @Subgrupos varchar(255) = NULL
 AS
-SELECT * FROM [Observações]
+SELECT * FROM [Observações] WHERE (@Código_Observação IS NULL OR [Código Observação] = @Código_Observação)
 GO
 CREATE PROCEDURE [Operacao_Central_Entrega_Delete]
-@p1 varchar(255) = NULL,
+@NumeroCupom decimal(18,4) = NULL,
 @NumeroLoja decimal(18,4) = NULL,
 @SaidaEntregador bit = NULL,
 @SaidaCancelamento bit = NULL,
@@ -10207,13 +10628,13 @@ CREATE PROCEDURE [Operacao_Central_Entrega_Delete]
 @BloqueiaPedido bit = NULL,
 @Pedido_Bloqueado bit = NULL,
 @Pedido_Nao_Bloqueado bit = NULL,
-@Pedido_Expedido decimal(18,4) = NULL,
+@Pedido_Expedido bit = NULL,
 @PedidoDesbloqueia bit = NULL
 AS
 DELETE FROM [Operacao Central de Entrega] WHERE [Pedido Bloqueado] = @Pedido_Bloqueado AND [Pedido Nao Bloqueado] = @Pedido_Nao_Bloqueado AND [Pedido Expedido] = @Pedido_Expedido
 GO
 CREATE PROCEDURE [Operacao_Central_Entrega_Insert]
-@p1 varchar(255) = NULL,
+@NumeroCupom decimal(18,4) = NULL,
 @NumeroLoja decimal(18,4) = NULL,
 @SaidaEntregador bit = NULL,
 @SaidaCancelamento bit = NULL,
@@ -10221,29 +10642,29 @@ CREATE PROCEDURE [Operacao_Central_Entrega_Insert]
 @BloqueiaPedido bit = NULL,
 @Pedido_Bloqueado bit = NULL,
 @Pedido_Nao_Bloqueado bit = NULL,
-@Pedido_Expedido decimal(18,4) = NULL,
+@Pedido_Expedido bit = NULL,
 @PedidoDesbloqueia bit = NULL
 AS
 INSERT INTO [Operacao Central de Entrega] ([Pedido Bloqueado], [Pedido Nao Bloqueado], [Pedido Expedido]) VALUES (@Pedido_Bloqueado, @Pedido_Nao_Bloqueado, @Pedido_Expedido)
 GO
 CREATE PROCEDURE [ORCAMENTO_Excluir_Item]
-@p1 varchar(255) = NULL,
+@Orcamento_Atual varchar(255) = NULL,
 @lst_Produto decimal(18,4) = NULL
 AS
-DELETE FROM [ORCAMENTO] WHERE [lst Produto] = @lst_Produto
+DELETE FROM [ORCAMENTO] WHERE [Orcamento Atual] = @Orcamento_Atual AND [lst Produto] = @lst_Produto
 GO
 CREATE PROCEDURE [ORCAMENTO_Inserir]
-@p1 varchar(255) = NULL,
 @Orcamento_Atual varchar(255) = NULL,
-@Config_Usuario_Nome varchar(255) = NULL,
 @OrcamentoAtual varchar(255) = NULL,
-@OrcamentoAtual2 varchar(255) = NULL
+@Config_Usuario_Nome varchar(255) = NULL,
+@OrcamentoAtual2 varchar(255) = NULL,
+@OrcamentoAtual3 varchar(255) = NULL
 AS
 INSERT INTO [ORCAMENTO] ([Orcamento Atual], [Config Usuario Nome]) VALUES (@Orcamento_Atual, @Config_Usuario_Nome)
 GO
 CREATE PROCEDURE [ORCAMENTO_Inserir_Item]
-@p1 varchar(255) = NULL,
 @Orcamento_Atual varchar(255) = NULL,
+@OrcamentoAtual varchar(255) = NULL,
 @Codigo_Produto float = NULL,
 @Item_Atual decimal(18,4) = NULL,
 @Valor_Desconto decimal(18,4) = NULL,
@@ -10251,7 +10672,7 @@ CREATE PROCEDURE [ORCAMENTO_Inserir_Item]
 @Config_Usuario_Nome varchar(255) = NULL,
 @ItemAtual2 decimal(18,4) = NULL,
 @Desconto_Socio_Torcedor decimal(18,4) = NULL,
-@OrcamentoAtual varchar(255) = NULL
+@OrcamentoAtual2 varchar(255) = NULL
 AS
 INSERT INTO [ORCAMENTO] ([Orcamento Atual], [Codigo Produto], [Item Atual], [Valor Desconto], [Config Usuario Nome], [Desconto Socio Torcedor]) VALUES (@Orcamento_Atual, @Codigo_Produto, @Item_Atual, @Valor_Desconto, @Config_Usuario_Nome, @Desconto_Socio_Torcedor)
 GO
@@ -10262,7 +10683,7 @@ AS
 SELECT * FROM [ORCAMENTO] WHERE (@ID_ORCAMENTO IS NULL OR [ID_ORCAMENTO] = @ID_ORCAMENTO) AND (@LOJA IS NULL OR [LOJA] = @LOJA)
 GO
 CREATE PROCEDURE [ORCAMENTO_TOTAIS]
-@p1 varchar(255) = NULL,
+@Orcamento_Atual varchar(255) = NULL,
 @Código_Loja int = NULL
 AS
 SELECT * FROM [ORCAMENTO] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
@@ -10352,20 +10773,20 @@ SELECT * FROM [Cartões Crédito]
 GO
 CREATE PROCEDURE [Pagamento_Seleciona_Tickets]
 @ConfigLoja decimal(18,4) = NULL,
-@CodigoCartaoTicket decimal(18,4) = NULL
+@Código_Ticket decimal(18,4) = NULL
 AS
-SELECT * FROM [Tickets]
+SELECT * FROM [Tickets] WHERE (@Código_Ticket IS NULL OR [Código Ticket] = @Código_Ticket)
 GO
 CREATE PROCEDURE [Pedido_Compra_Busca_NF]
-@p1 varchar(255) = NULL,
+@NUMERO_NF int = NULL,
 @SerieNF varchar(255) = NULL,
 @FornNF varchar(255) = NULL,
 @Pedido decimal(18,4) = NULL
 AS
-SELECT * FROM [pedido]
+SELECT * FROM [pedido] WHERE (@NUMERO_NF IS NULL OR [NUMERO_NF] = @NUMERO_NF)
 GO
 CREATE PROCEDURE [Pedido_Compra_Edita]
-@p1 varchar(255) = NULL,
+@Pedido decimal(18,4) = NULL,
 @Loja int = NULL,
 @Entrega datetime = NULL,
 @Fornecedor varchar(255) = NULL,
@@ -10390,7 +10811,7 @@ AS
 SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@NUMERO_NF IS NULL OR [NUMERO_NF] = @NUMERO_NF)
 GO
 CREATE PROCEDURE [PEDIDO_EXCLUIR_ITEM]
-@p1 varchar(255) = NULL,
+@Código int = NULL,
 @Loja int = NULL,
 @LinhaSelecionada decimal(18,4) = NULL,
 @LinhaSelecionada2 decimal(18,4) = NULL,
@@ -10398,60 +10819,60 @@ CREATE PROCEDURE [PEDIDO_EXCLUIR_ITEM]
 @Config_Vendas_Baixar_Estoque_OnLine bit = NULL,
 @LinhaSelecionada4 varchar(255) = NULL
 AS
-DELETE FROM [pedido] WHERE [Loja] = @Loja
+DELETE FROM [pedido] WHERE [Código] = @Código AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [PEDIDO_HISTORICO_Listar]
-@codigoPedido varchar(255) = NULL,
+@Código int = NULL,
 @Código_Loja int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [PEDIDO_INSERT]
-@p1 varchar(255) = NULL,
+@Loja int = NULL,
 @Código_Cliente int = NULL,
 @PedidoAtual varchar(255) = NULL,
 @p4 decimal(18,4) = NULL,
 @p5 decimal(18,4) = NULL,
 @datatemp varchar(255) = NULL
 AS
-INSERT INTO [pedido] ([Código Cliente]) VALUES (@Código_Cliente)
+INSERT INTO [pedido] ([Loja], [Código Cliente]) VALUES (@Loja, @Código_Cliente)
 GO
 CREATE PROCEDURE [PEDIDO_ITEM_ESTOQUE]
-@p1 varchar(255) = NULL,
+@numeroFechamento decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [pedido_item] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [PEDIDO_ITEM_INSERT]
-@p1 varchar(255) = NULL,
+@Código int = NULL,
 @PedidoAtual decimal(18,4) = NULL,
 @Código_Produto float = NULL,
 @ItemAtual decimal(18,4) = NULL,
 @DESCONTO_ITEM decimal(18,4) = NULL,
 @DescontoSocioTorcedor decimal(18,4) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@OPERADOR varchar(255) = NULL,
 @ItemAtual2 decimal(18,4) = NULL,
 @Config_Vendas_Baixar_Estoque_OnLine bit = NULL,
 @BaixaEstoqueOnLine bit = NULL,
 @ItemAtual3 varchar(255) = NULL,
 @PedidoAtual2 varchar(255) = NULL
 AS
-INSERT INTO [pedido_item] ([Código Produto], [DESCONTO_ITEM], [DescontoSocioTorcedor]) VALUES (@Código_Produto, @DESCONTO_ITEM, @DescontoSocioTorcedor)
+INSERT INTO [pedido_item] ([Código], [Código Produto], [DESCONTO_ITEM], [DescontoSocioTorcedor], [OPERADOR]) VALUES (@Código, @Código_Produto, @DESCONTO_ITEM, @DescontoSocioTorcedor, @OPERADOR)
 GO
 CREATE PROCEDURE [PEDIDO_ITEM_Listar]
-@codigoPedido varchar(255) = NULL,
+@Código int = NULL,
 @Código_Loja int = NULL,
 @SERVICO varchar(255) = NULL,
 @IDENTIFICADORES varchar(255) = NULL
 AS
-SELECT * FROM [pedido_item] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT * FROM [pedido_item] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [PEDIDO_Listar]
+@Código int = NULL,
 @codigoPedido varchar(255) = NULL,
-@codigoPedido2 varchar(255) = NULL,
 @Código_Loja int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [PEDIDO_LISTAR_ITENS_BAIXA_ESTOQUE]
 @p1 varchar(255) = NULL,
@@ -10465,16 +10886,16 @@ AS
 SELECT * FROM [pedido] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa)
 GO
 CREATE PROCEDURE [PEDIDO_NF_Inserir]
-@p1 varchar(255) = NULL,
+@CodigoPedido varchar(255) = NULL,
 @Código_Loja int = NULL,
 @NUMERO_NF int = NULL,
-@TipoNota decimal(18,4) = NULL,
+@ID_TIPO_NOTA int = NULL,
 @OPERADOR varchar(255) = NULL,
 @GuidNfe varchar(255) = NULL,
 @null varchar(255) = NULL,
 @GuidVenda varchar(255) = NULL
 AS
-INSERT INTO [pedido_nf] ([Código Loja], [NUMERO_NF], [OPERADOR], [GuidNfe], [GuidVenda]) VALUES (@Código_Loja, @NUMERO_NF, @OPERADOR, @GuidNfe, @GuidVenda)
+INSERT INTO [pedido_nf] ([Código Loja], [NUMERO_NF], [ID_TIPO_NOTA], [OPERADOR], [GuidNfe], [GuidVenda]) VALUES (@Código_Loja, @NUMERO_NF, @ID_TIPO_NOTA, @OPERADOR, @GuidNfe, @GuidVenda)
 GO
 CREATE PROCEDURE [PEDIDO_NF_Listar]
 @codigoPedido varchar(255) = NULL,
@@ -10483,42 +10904,43 @@ AS
 SELECT * FROM [pedido_nf] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [PEDIDO_NUMIDENT_Existe]
+@ID_IDENT int = NULL
 AS
-SELECT * FROM [pedido]
+SELECT * FROM [pedido] WHERE (@ID_IDENT IS NULL OR [ID_IDENT] = @ID_IDENT)
 GO
 CREATE PROCEDURE [PEDIDO_PAGAMENTO_Inserir]
-@p1 varchar(255) = NULL,
+@Código int = NULL,
 @Código_Loja int = NULL,
 @Forma_Pagamento varchar(255) = NULL,
 @Código_Pagamento int = NULL,
 @Tipo_Cartão varchar(255) = NULL,
 @GuidVenda varchar(255) = NULL
 AS
-INSERT INTO [pedido] ([Código Loja], [Forma Pagamento], [Código Pagamento], [Tipo Cartão], [GuidVenda]) VALUES (@Código_Loja, @Forma_Pagamento, @Código_Pagamento, @Tipo_Cartão, @GuidVenda)
+INSERT INTO [pedido] ([Código], [Código Loja], [Forma Pagamento], [Código Pagamento], [Tipo Cartão], [GuidVenda]) VALUES (@Código, @Código_Loja, @Forma_Pagamento, @Código_Pagamento, @Tipo_Cartão, @GuidVenda)
 GO
 CREATE PROCEDURE [PEDIDO_PAGAMENTO_Listar]
-@codigoPedido varchar(255) = NULL,
+@Código int = NULL,
 @Código_Loja int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [PEDIDO_PRODUTOIDENT_DELETE]
 @ID_PEDIDO int = NULL,
 @Loja int = NULL,
-@seqItem decimal(18,4) = NULL,
+@SEQ_ITEM_PEDIDO int = NULL,
 @ID_IDENT int = NULL
 AS
-DELETE FROM [pedido] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [Loja] = @Loja AND [ID_IDENT] = @ID_IDENT
+DELETE FROM [pedido] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [Loja] = @Loja AND [SEQ_ITEM_PEDIDO] = @SEQ_ITEM_PEDIDO AND [ID_IDENT] = @ID_IDENT
 GO
 CREATE PROCEDURE [PEDIDO_PRODUTOIDENT_INSERT]
 @ID_PEDIDO int = NULL,
 @Loja int = NULL,
-@seqItem decimal(18,4) = NULL,
+@SEQ_ITEM_PEDIDO int = NULL,
 @ID_IDENT int = NULL,
 @GuidNfe varchar(255) = NULL,
 @GuidVenda varchar(255) = NULL
 AS
-INSERT INTO [pedido] ([ID_PEDIDO], [Loja], [ID_IDENT], [GuidNfe], [GuidVenda]) VALUES (@ID_PEDIDO, @Loja, @ID_IDENT, @GuidNfe, @GuidVenda)
+INSERT INTO [pedido] ([ID_PEDIDO], [Loja], [SEQ_ITEM_PEDIDO], [ID_IDENT], [GuidNfe], [GuidVenda]) VALUES (@ID_PEDIDO, @Loja, @SEQ_ITEM_PEDIDO, @ID_IDENT, @GuidNfe, @GuidVenda)
 GO
 CREATE PROCEDURE [PEDIDO_PRODUTOIDENT_SELECT]
 @ID_PEDIDO int = NULL,
@@ -10527,13 +10949,13 @@ AS
 SELECT * FROM [pedido] WHERE (@ID_PEDIDO IS NULL OR [ID_PEDIDO] = @ID_PEDIDO) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [PEDIDO_RETORNO_ESTOQUE_BAIXADO]
-@p1 varchar(255) = NULL,
+@Código int = NULL,
 @Código_Loja int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [Pedido_Seleciona_Pontos_Impressao]
-@p1 varchar(255) = NULL,
+@Mesa int = NULL,
 @Terminal int = NULL,
 @Cozinha varchar(255) = NULL,
 @Copa varchar(255) = NULL,
@@ -10549,49 +10971,49 @@ CREATE PROCEDURE [Pedido_Seleciona_Pontos_Impressao]
 @Copa9 varchar(255) = NULL,
 @Copa10 varchar(255) = NULL
 AS
-SELECT * FROM [pedido]
+SELECT * FROM [pedido] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa)
 GO
 CREATE PROCEDURE [PEDIDO_SUBTOTAIS]
-@codigoPedido varchar(255) = NULL,
+@Código int = NULL,
 @Código_Loja int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [PEDIDO_TOTAIS]
-@p1 varchar(255) = NULL,
+@Código int = NULL,
 @pedidoLOAD decimal(18,4) = NULL,
 @pedidoLOAD2 bit = NULL,
 @p4 decimal(18,4) = NULL,
 @tipoTaxa varchar(255) = NULL
 AS
-SELECT * FROM [pedido]
+SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código)
 GO
 CREATE PROCEDURE [PEDIDO_TOTAIS_PAGAMENTO]
-@p1 varchar(255) = NULL,
+@Código int = NULL,
 @Código_Loja int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [PEDIDO_TROCAR_STATUS]
-@p1 varchar(255) = NULL,
+@Código int = NULL,
 @Código_Loja int = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @STATUS int = NULL,
 @GuidVenda varchar(255) = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja) AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
+SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja) AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
 GO
 CREATE PROCEDURE [PedidoEntregueGeraNumero]
 AS
 SELECT * FROM [pedido]
 GO
 CREATE PROCEDURE [PEDIDOITEM_DESCONTO_UPDATE]
-@p1 varchar(255) = NULL,
+@Código int = NULL,
 @Loja int = NULL,
 @SEQ_ITEM_PEDIDO int = NULL,
 @DESCONTO_PEDIDO decimal(18,4) = NULL
 AS
-UPDATE [pedido_item] SET [SEQ_ITEM_PEDIDO] = @SEQ_ITEM_PEDIDO, [DESCONTO_PEDIDO] = @DESCONTO_PEDIDO WHERE [Loja] = @Loja
+UPDATE [pedido_item] SET [SEQ_ITEM_PEDIDO] = @SEQ_ITEM_PEDIDO, [DESCONTO_PEDIDO] = @DESCONTO_PEDIDO WHERE [Código] = @Código AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [PEDIDOITEM_IDENTIFICADOR_DELETE]
 @InputDado varchar(255) = NULL,
@@ -10600,7 +11022,7 @@ AS
 DELETE FROM [PEDIDOITEM_IDENTIFICADOR] WHERE [Código Loja] = @Código_Loja
 GO
 CREATE PROCEDURE [Pedidos_Cancelados_Central_Entrega_Insert]
-@p1 varchar(255) = NULL,
+@Mesa int = NULL,
 @Contador decimal(18,4) = NULL,
 @Motivo varchar(255) = NULL,
 @Operador varchar(255) = NULL,
@@ -10609,7 +11031,7 @@ CREATE PROCEDURE [Pedidos_Cancelados_Central_Entrega_Insert]
 @Encerrado bit = NULL,
 @Cupom decimal(18,4) = NULL
 AS
-INSERT INTO [Pedidos Cancelados] ([Loja]) VALUES (@Loja)
+INSERT INTO [Pedidos Cancelados] ([Mesa], [Loja]) VALUES (@Mesa, @Loja)
 GO
 CREATE PROCEDURE [Pedidos_Compras_Encomendado]
 @CONTADOR varchar(255) = NULL,
@@ -10619,7 +11041,7 @@ AS
 SELECT * FROM [Pedidos Compras]
 GO
 CREATE PROCEDURE [Pedidos_Compras_Entregues_Insert_01_30]
-@p1 varchar(255) = NULL,
+@Pedido varchar(255) = NULL,
 @DataEntrada datetime = NULL,
 @Data_Pedido datetime = NULL,
 @GridView2 varchar(255) = NULL,
@@ -10627,7 +11049,7 @@ CREATE PROCEDURE [Pedidos_Compras_Entregues_Insert_01_30]
 @Fornecedor varchar(255) = NULL,
 @GridView22 varchar(255) = NULL,
 @GridView23 varchar(255) = NULL,
-@Bonificado decimal(18,4) = NULL,
+@Bonificado bit = NULL,
 @p10 varchar(255) = NULL,
 @itemDesconto decimal(18,4) = NULL,
 @itemAcrescimo decimal(18,4) = NULL,
@@ -10672,7 +11094,7 @@ CREATE PROCEDURE [Pedidos_Compras_Entregues_Insert_01_30]
 @RelatorioDRE2 varchar(255) = NULL,
 @CalculaPercentualProduto varchar(255) = NULL
 AS
-INSERT INTO [Pedidos Compras Entregues] ([Data Pedido], [Fornecedor], [Bonificado], [Loja], [Data Emissão], [Frete por Conta], [Transportadora], [Estado Transportadora], [Placa Veiculo]) VALUES (@Data_Pedido, @Fornecedor, @Bonificado, @Loja, @Data_Emissão, @Frete_por_Conta, @Transportadora, @Estado_Transportadora, @Placa_Veiculo)
+INSERT INTO [Pedidos Compras Entregues] ([Pedido], [Data Pedido], [Fornecedor], [Bonificado], [Loja], [Data Emissão], [Frete por Conta], [Transportadora], [Estado Transportadora], [Placa Veiculo]) VALUES (@Pedido, @Data_Pedido, @Fornecedor, @Bonificado, @Loja, @Data_Emissão, @Frete_por_Conta, @Transportadora, @Estado_Transportadora, @Placa_Veiculo)
 GO
 CREATE PROCEDURE [Pedidos_Entregador_Seleciona]
 @Codigo float = NULL,
@@ -10680,14 +11102,21 @@ CREATE PROCEDURE [Pedidos_Entregador_Seleciona]
 AS
 SELECT * FROM [pedido] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
+CREATE PROCEDURE [Pedidos_Recebidos_Central_Entrega_Insert]
+@Nº_Cupom int = NULL,
+@Retorno1 decimal(18,4) = NULL,
+@guidVendaGravar varchar(255) = NULL
+AS
+INSERT INTO [Pedidos Recebidos Central Entrega] ([Nº Cupom]) VALUES (@Nº_Cupom)
+GO
 CREATE PROCEDURE [Pesquisa_Clientes_Numerico]
-@p1 varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Clientes]
 GO
 CREATE PROCEDURE [Pesquisa_Clientes_Texto]
-@p1 varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL,
 @Loja2 decimal(18,4) = NULL
@@ -10703,13 +11132,13 @@ AS
 DELETE FROM [Plano de Contas]
 GO
 CREATE PROCEDURE [Plano_Contas_Filtra_Grade_Numerico]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL
 AS
 SELECT * FROM [Plano de Contas]
 GO
 CREATE PROCEDURE [Plano_Contas_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Plano de Contas]
@@ -10735,31 +11164,31 @@ AS
 SELECT * FROM [Plano de Contas]
 GO
 CREATE PROCEDURE [Plano_Contas_Update_Registro]
-@p1 varchar(255) = NULL,
-@p2 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Nome varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @txt1ou2 varchar(255) = NULL,
 @Código_Conta int = NULL,
 @Esperado decimal(18,4) = NULL,
 @Grupo_DRE varchar(255) = NULL
 AS
-UPDATE [Plano de Contas] SET [Grupo DRE] = @Grupo_DRE WHERE [Código Conta] = @Código_Conta
+UPDATE [Plano de Contas] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Grupo DRE] = @Grupo_DRE WHERE [Código Conta] = @Código_Conta
 GO
 CREATE PROCEDURE [Poduto_Marketing_Delete]
-@p1 varchar(255) = NULL,
+@Codigo float = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Poduto Marketing] WHERE [Loja] = @Loja
+DELETE FROM [Poduto Marketing] WHERE [Codigo] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Poduto_Marketing_Insert]
-@p1 varchar(255) = NULL,
+@Codigo float = NULL,
 @Numero_Dia int = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Poduto Marketing] ([Numero Dia], [Loja]) VALUES (@Numero_Dia, @Loja)
+INSERT INTO [Poduto Marketing] ([Codigo], [Numero Dia], [Loja]) VALUES (@Codigo, @Numero_Dia, @Loja)
 GO
 CREATE PROCEDURE [Pontos_Franquia_Inserir_Registro]
-@p1 varchar(255) = NULL,
+@p1 datetime = NULL,
 @ConfigUsuarioNome varchar(255) = NULL,
 @Código_Loja int = NULL,
 @Data datetime = NULL,
@@ -10770,13 +11199,13 @@ AS
 INSERT INTO [Pontos Franquia] ([Código Loja]) VALUES (@Código_Loja)
 GO
 CREATE PROCEDURE [Portaria_Update_Produto]
-@p1 varchar(255) = NULL,
+@Mesa decimal(18,4) = NULL,
 @Gerado bit = NULL,
-@DataHora datetime = NULL,
+@Data_Hora_Venda datetime = NULL,
 @Cliente varchar(255) = NULL,
 @Loja_Cliente decimal(18,4) = NULL
 AS
-UPDATE [Produto] SET [Cliente] = @Cliente WHERE [Loja Cliente] = @Loja_Cliente
+UPDATE [Produto] SET [Data/Hora Venda] = @Data_Hora_Venda, [Cliente] = @Cliente WHERE [Loja Cliente] = @Loja_Cliente
 GO
 CREATE PROCEDURE [Proc_Rel_24_ListaProduto]
 @ChkExibirnoCardapio bit = NULL,
@@ -10789,7 +11218,7 @@ AS
 SELECT * FROM [Cartões Pagos]
 GO
 CREATE PROCEDURE [Procura_Cartoes_Pagos_Filtra_Grade]
-@p1 varchar(255) = NULL,
+@CriterioBusca varchar(255) = NULL,
 @DigiteAqui decimal(18,4) = NULL,
 @p3 bit = NULL
 AS
@@ -10798,9 +11227,9 @@ GO
 CREATE PROCEDURE [Produto_]
 @TipoTabela varchar(255) = NULL,
 @Loja int = NULL,
-@LojaDestino decimal(18,4) = NULL
+@Loja_Destino_Pedido varchar(255) = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@Loja_Destino_Pedido IS NULL OR [Loja Destino Pedido] = @Loja_Destino_Pedido)
 GO
 CREATE PROCEDURE [Produto_COFINS_Seleciona]
 @Código int = NULL
@@ -10808,7 +11237,7 @@ AS
 SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
 GO
 CREATE PROCEDURE [Produto_Cortesia_Cliente_Inserir]
-@p1 varchar(255) = NULL,
+@Código_Cliente int = NULL,
 @Loja_Cliente decimal(18,4) = NULL,
 @GetRowCellDisplayText varchar(255) = NULL,
 @GetRowCellDisplayText2 varchar(255) = NULL,
@@ -10816,7 +11245,7 @@ CREATE PROCEDURE [Produto_Cortesia_Cliente_Inserir]
 @p6 bit = NULL,
 @ConfigUsuarioNome varchar(255) = NULL
 AS
-INSERT INTO [Produto Cortesia Cliente] ([Loja Cliente]) VALUES (@Loja_Cliente)
+INSERT INTO [Produto Cortesia Cliente] ([Código Cliente], [Loja Cliente]) VALUES (@Código_Cliente, @Loja_Cliente)
 GO
 CREATE PROCEDURE [PRODUTO_IDENTIFICADORES_SELECT]
 @ID_PEDIDO int = NULL,
@@ -10829,6 +11258,19 @@ CREATE PROCEDURE [Produto_IPI_Seleciona]
 @Código int = NULL
 AS
 SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
+GO
+CREATE PROCEDURE [PRODUTO_NUMIDENT_DELETE]
+@ID_IDENT int = NULL
+AS
+DELETE FROM [PRODUTO_NUMIDENT] WHERE [ID_IDENT] = @ID_IDENT
+GO
+CREATE PROCEDURE [PRODUTO_NUMIDENT_INSERT]
+@Loja int = NULL,
+@CodProd decimal(18,4) = NULL,
+@CodIdentificador varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL
+AS
+INSERT INTO [PRODUTO_NUMIDENT] ([Loja]) VALUES (@Loja)
 GO
 CREATE PROCEDURE [PRODUTO_NUMIDENT_MULTISELECT]
 @Loja int = NULL,
@@ -10851,6 +11293,7 @@ AS
 SELECT * FROM [PRODUTO_NUMIDENT] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@COD_PRODUTO IS NULL OR [Código Produto] = @COD_PRODUTO) AND (@COD_IDENT IS NULL OR [COD_IDENT] = @COD_IDENT)
 GO
 CREATE PROCEDURE [Produto_PIS_COFINS_Copiar_Multiplos]
+@Operador varchar(255) = NULL
 AS
 SELECT * FROM [Produto]
 GO
@@ -10881,14 +11324,14 @@ SELECT * FROM [Produto] WHERE (@Código_Produto IS NULL OR [Código Produto] = @
 GO
 CREATE PROCEDURE [ProdutoHappyHour_Delete]
 @CodProdutoPai int = NULL,
-@CodProdutoHappyHour int = NULL,
+@CodProdutoHappyHour varchar(255) = NULL,
 @CodLoja int = NULL
 AS
-DELETE FROM [ProdutoHappyHour] WHERE [CodProdutoPai] = @CodProdutoPai AND [CodProdutoHappyHour] = @CodProdutoHappyHour AND [CodLoja] = @CodLoja
+DELETE FROM [ProdutoHappyHour] WHERE [CodProdutoPai] = @CodProdutoPai AND [Abate Produto Happy Hour] = @CodProdutoHappyHour AND [CodLoja] = @CodLoja
 GO
 CREATE PROCEDURE [ProdutoHappyHour_Insert_Update]
 @CodProdutoPai int = NULL,
-@CodProdutoHappyHour int = NULL,
+@CodProdutoHappyHour varchar(255) = NULL,
 @CodLoja int = NULL,
 @SegundaFeira varchar(255) = NULL,
 @TercaFeira varchar(255) = NULL,
@@ -10904,7 +11347,7 @@ CREATE PROCEDURE [ProdutoHappyHour_Insert_Update]
 @SomenteUmProduto varchar(255) = NULL,
 @LancarProximoPedido varchar(255) = NULL
 AS
-INSERT INTO [ProdutoHappyHour] ([CodProdutoPai], [CodProdutoHappyHour], [CodLoja], [SegundaFeira], [TercaFeira], [QuartaFeira], [QuintaFeira], [SextaFeira], [Sabado], [Domingo], [DataInicio], [DataTermino], [PrecoDesconto], [DescontoEmPercentual], [SomenteUmProduto], [LancarProximoPedido]) VALUES (@CodProdutoPai, @CodProdutoHappyHour, @CodLoja, @SegundaFeira, @TercaFeira, @QuartaFeira, @QuintaFeira, @SextaFeira, @Sabado, @Domingo, @DataInicio, @DataTermino, @PrecoDesconto, @DescontoEmPercentual, @SomenteUmProduto, @LancarProximoPedido)
+INSERT INTO [ProdutoHappyHour] ([CodProdutoPai], [Abate Produto Happy Hour], [CodLoja], [SegundaFeira], [TercaFeira], [QuartaFeira], [QuintaFeira], [SextaFeira], [Sabado], [Domingo], [Promo Data Inicio], [DataTermino], [PrecoDesconto], [DescontoEmPercentual], [SomenteUmProduto], [LancarProximoPedido]) VALUES (@CodProdutoPai, @CodProdutoHappyHour, @CodLoja, @SegundaFeira, @TercaFeira, @QuartaFeira, @QuintaFeira, @SextaFeira, @Sabado, @Domingo, @DataInicio, @DataTermino, @PrecoDesconto, @DescontoEmPercentual, @SomenteUmProduto, @LancarProximoPedido)
 GO
 CREATE PROCEDURE [ProdutoHappyHour_Select]
 @Codigo decimal(18,4) = NULL
@@ -10913,7 +11356,7 @@ SELECT * FROM [ProdutoHappyHour]
 GO
 CREATE PROCEDURE [ProdutoHappyHour_SelectALL]
 @CodProdutoPai int = NULL,
-@CodProdutoHappyHour int = NULL,
+@CodProdutoHappyHour varchar(255) = NULL,
 @CodLoja int = NULL
 AS
 SELECT * FROM [ProdutoHappyHour]
@@ -10969,7 +11412,7 @@ AS
 SELECT * FROM [Produto]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Estoque_Auxiliar]
-@p1 varchar(255) = NULL,
+@Produto varchar(255) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
@@ -10991,7 +11434,7 @@ GO
 CREATE PROCEDURE [Produtos_Carrega_Lojas]
 @Licenca_Multilojas_QTDE varchar(255) = NULL,
 @Loja int = NULL,
-@ConfigUsuarioCodigo varchar(255) = NULL
+@Operador varchar(255) = NULL
 AS
 SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
@@ -11033,11 +11476,11 @@ AS
 DELETE FROM [Produto] WHERE [Código] = @Código
 GO
 CREATE PROCEDURE [Produtos_Desconto_Inserir]
-@p1 varchar(255) = NULL,
+@Código_Desconto decimal(18,4) = NULL,
 @Código_Produto float = NULL,
 @Nome_Produto varchar(255) = NULL
 AS
-INSERT INTO [Produto] ([Código Produto], [Nome Produto]) VALUES (@Código_Produto, @Nome_Produto)
+INSERT INTO [Produto] ([Código Desconto], [Código Produto], [Nome Produto]) VALUES (@Código_Desconto, @Código_Produto, @Nome_Produto)
 GO
 CREATE PROCEDURE [Produtos_Desconto_Verifica_Cadastrado]
 @Código int = NULL
@@ -11045,13 +11488,13 @@ AS
 SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
 GO
 CREATE PROCEDURE [Produtos_Inserir_Cancelamento]
-@p1 varchar(255) = NULL,
+@Mesa decimal(18,4) = NULL,
 @Garçom decimal(18,4) = NULL,
 @Código_Produto float = NULL,
 @Nome_Produto varchar(255) = NULL,
 @Quantidade decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
-@DataHora_Pedido datetime = NULL,
+@Data_Hora_Venda datetime = NULL,
 @Comanda varchar(255) = NULL,
 @Situação varchar(255) = NULL,
 @Impresso bit = NULL,
@@ -11067,17 +11510,17 @@ CREATE PROCEDURE [Produtos_Inserir_Cancelamento]
 @Cupom varchar(255) = NULL,
 @TableLocal bit = NULL,
 @ItemCupom decimal(18,4) = NULL,
-@eSocioTorcedor bit = NULL,
+@descontoSocioTorcedor decimal(18,4) = NULL,
 @guidVendaGravar varchar(255) = NULL,
 @null varchar(255) = NULL,
 @GuidNfe varchar(255) = NULL,
 @NumeroSerieECF varchar(255) = NULL,
 @COO varchar(255) = NULL
 AS
-INSERT INTO [Produto] ([Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Comanda], [Situação], [Impresso], [Local Impressão], [Observação], [Período], [Operador], [Loja], [Data Caixa], [Cupom], [GuidNfe], [COO]) VALUES (@Garçom, @Código_Produto, @Nome_Produto, @Quantidade, @Preço, @Comanda, @Situação, @Impresso, @Local_Impressão, @Observação, @Período, @Operador, @Loja, @Data_Caixa, @Cupom, @GuidNfe, @COO)
+INSERT INTO [Produto] ([Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Data/Hora Venda], [Comanda], [Situação], [Impresso], [Local Impressão], [Observação], [Período], [Operador], [Loja], [Data Caixa], [Cupom], [descontoSocioTorcedor], [GuidNfe], [COO]) VALUES (@Garçom, @Código_Produto, @Nome_Produto, @Quantidade, @Preço, @Data_Hora_Venda, @Comanda, @Situação, @Impresso, @Local_Impressão, @Observação, @Período, @Operador, @Loja, @Data_Caixa, @Cupom, @descontoSocioTorcedor, @GuidNfe, @COO)
 GO
 CREATE PROCEDURE [Produtos_Insert_Cancelamento_ECF]
-@p1 varchar(255) = NULL,
+@arzMesa decimal(18,4) = NULL,
 @Código int = NULL,
 @Produto varchar(255) = NULL,
 @Quantidade decimal(18,4) = NULL,
@@ -11090,14 +11533,14 @@ AS
 INSERT INTO [Produto] ([Código], [Produto], [Quantidade], [Preço], [Nº Cupom Entrega]) VALUES (@Código, @Produto, @Quantidade, @Preço, @Nº_Cupom_Entrega)
 GO
 CREATE PROCEDURE [Produtos_Pesquisa_Numerica]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Produtos_Pesquisa_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
@@ -11124,13 +11567,13 @@ AS
 DELETE FROM [Recebimentos]
 GO
 CREATE PROCEDURE [Recebimento_Inserir_Caixa]
-@p1 varchar(255) = NULL,
+@DayHour datetime = NULL,
 @Valor_Líquido decimal(18,4) = NULL,
 @Tipo_Pagamento varchar(255) = NULL,
 @CupomNumero decimal(18,4) = NULL,
 @VencimentoDay datetime = NULL,
-@Compensado decimal(18,4) = NULL,
-@OperadorNome varchar(255) = NULL,
+@Compensado bit = NULL,
+@Operador varchar(255) = NULL,
 @ValorBruto decimal(18,4) = NULL,
 @Pessoas decimal(18,4) = NULL,
 @Banco varchar(255) = NULL,
@@ -11144,13 +11587,13 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @ToShortTimeString varchar(255) = NULL,
 @Loja int = NULL,
 @arzBAL bit = NULL,
-@ComCartao bit = NULL,
-@ComTicket bit = NULL,
+@Cartão decimal(18,4) = NULL,
+@Ticket decimal(18,4) = NULL,
 @Entregador varchar(255) = NULL,
 @CaixaNumero varchar(255) = NULL,
 @TempoEntrega datetime = NULL,
 @TempoPreparo datetime = NULL,
-@ConfigDataCaixa datetime = NULL,
+@Data_Caixa datetime = NULL,
 @Repique bit = NULL,
 @ChequeRG2 varchar(255) = NULL,
 @PagtoPendura bit = NULL,
@@ -11196,7 +11639,7 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @VendaSAT bit = NULL,
 @chaveCFe varchar(255) = NULL
 AS
-INSERT INTO [Recebimentos] ([Valor Líquido], [Tipo Pagamento], [Compensado], [Loja], [Data]) VALUES (@Valor_Líquido, @Tipo_Pagamento, @Compensado, @Loja, @Data)
+INSERT INTO [Recebimentos] ([Valor Líquido], [Tipo Pagamento], [Compensado], [Operador], [Loja], [Cartão], [Ticket], [Data Caixa], [Data]) VALUES (@Valor_Líquido, @Tipo_Pagamento, @Compensado, @Operador, @Loja, @Cartão, @Ticket, @Data_Caixa, @Data)
 GO
 CREATE PROCEDURE [Recebimento_Inserir_Composicoes]
 @dsComposicao varchar(255) = NULL,
@@ -11408,26 +11851,46 @@ AS
 SELECT * FROM [Recebimentos]
 GO
 CREATE PROCEDURE [Recebimento_Procura_Controle]
-@p1 varchar(255) = NULL,
+@Loja int = NULL,
 @Caixa int = NULL,
 @Caixa2 decimal(18,4) = NULL,
 @Fechamento varchar(255) = NULL,
 @Tipo_Pagamento varchar(255) = NULL,
 @p6 bit = NULL
 AS
-SELECT * FROM [Recebimentos]
+SELECT * FROM [Recebimentos] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Recebimento_Verifica_Conta_Fechada]
 @mEsa decimal(18,4) = NULL
 AS
 SELECT * FROM [Recebimentos]
 GO
+CREATE PROCEDURE [Regiao_Cadastro_Inserir]
+@Nome_regiao varchar(255) = NULL,
+@Desc varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL
+AS
+INSERT INTO [Regiao_Cadastro] ([Nome_regiao]) VALUES (@Nome_regiao)
+GO
+CREATE PROCEDURE [Regiao_Cadastro_Update]
+@Codigo_Regiao int = NULL,
+@Nome_regiao varchar(255) = NULL,
+@Desc varchar(255) = NULL,
+@ConfigUsuarioNome varchar(255) = NULL
+AS
+UPDATE [Regiao_Cadastro] SET [Nome_regiao] = @Nome_regiao WHERE [Codigo_Regiao] = @Codigo_Regiao
+GO
 CREATE PROCEDURE [Regiao_Carrega_Grade]
 AS
 SELECT * FROM [Regiao]
 GO
+CREATE PROCEDURE [Regiao_Deleta_Registro]
+@CODIGO_REGIAO int = NULL
+AS
+DELETE FROM [Regiao] WHERE [CODIGO_REGIAO] = @CODIGO_REGIAO
+GO
 CREATE PROCEDURE [Regiao_Filtra_Grade]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Regiao]
@@ -11441,26 +11904,26 @@ AS
 SELECT * FROM [Regiao]
 GO
 CREATE PROCEDURE [Regiao_Seleciona_Registro]
-@Codigo varchar(255) = NULL
+@CODIGO_REGIAO int = NULL
 AS
-SELECT * FROM [Regiao]
+SELECT * FROM [Regiao] WHERE (@CODIGO_REGIAO IS NULL OR [CODIGO_REGIAO] = @CODIGO_REGIAO)
 GO
 CREATE PROCEDURE [Relacionamento_Financeiro_Delete]
-@p1 varchar(255) = NULL,
+@Codigo_Conta_Financeira int = NULL,
 @Controle_Conta_Financeira int = NULL,
-@ControleContaPagar decimal(18,4) = NULL,
+@Controle_Conta_a_Pagar int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Relacionamento Financeiro] WHERE [Controle Conta Financeira] = @Controle_Conta_Financeira AND [Loja] = @Loja
+DELETE FROM [Relacionamento Financeiro] WHERE [Codigo Conta Financeira] = @Codigo_Conta_Financeira AND [Controle Conta Financeira] = @Controle_Conta_Financeira AND [Controle Conta a Pagar] = @Controle_Conta_a_Pagar AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Relacionamento_Financeiro_Insert]
-@p1 varchar(255) = NULL,
+@Codigo_Conta_Financeira int = NULL,
 @Controle_Conta_Financeira int = NULL,
-@ControleContaPagar decimal(18,4) = NULL,
+@Controle_Conta_a_Pagar int = NULL,
 @Loja int = NULL,
 @GUID varchar(255) = NULL
 AS
-INSERT INTO [Relacionamento Financeiro] ([Controle Conta Financeira], [Loja]) VALUES (@Controle_Conta_Financeira, @Loja)
+INSERT INTO [Relacionamento Financeiro] ([Codigo Conta Financeira], [Controle Conta Financeira], [Controle Conta a Pagar], [Loja]) VALUES (@Codigo_Conta_Financeira, @Controle_Conta_Financeira, @Controle_Conta_a_Pagar, @Loja)
 GO
 CREATE PROCEDURE [Restaura_Cupom_Seleciona_Produto]
 AS
@@ -11477,13 +11940,13 @@ AS
 DELETE FROM [Retorno TEF]
 GO
 CREATE PROCEDURE [RetornoTEF_Insert]
-@p1 varchar(255) = NULL,
+@Codigo float = NULL,
 @Conteudo text = NULL
 AS
-INSERT INTO [Retorno TEF] ([Conteudo]) VALUES (@Conteudo)
+INSERT INTO [Retorno TEF] ([Codigo], [Conteudo]) VALUES (@Codigo, @Conteudo)
 GO
 CREATE PROCEDURE [Sangrias_Local_Insert]
-@p1 varchar(255) = NULL,
+@OperacaoData datetime = NULL,
 @Valor decimal(18,4) = NULL,
 @Tipo_Pagamento int = NULL,
 @Cupom decimal(18,4) = NULL,
@@ -11518,7 +11981,7 @@ AS
 SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
 GO
 CREATE PROCEDURE [Seleciona_Pedido_Entrega]
-@p1 varchar(255) = NULL,
+@p1 decimal(18,4) = NULL,
 @p2 decimal(18,4) = NULL,
 @Loja int = NULL,
 @TextoDigitado decimal(18,4) = NULL
@@ -11526,7 +11989,7 @@ AS
 SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Select_Estoque_Cupom_Cancelado]
-@p1 varchar(255) = NULL,
+@SerieEcf varchar(255) = NULL,
 @Coo decimal(18,4) = NULL,
 @Loja int = NULL,
 @cupomInteiro bit = NULL
@@ -11543,23 +12006,31 @@ AS
 DELETE FROM [Setores] WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Setores_Filtra_Grade]
-@c_Box_Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @Busca_Rapida varchar(255) = NULL
 AS
 SELECT * FROM [Setores]
 GO
 CREATE PROCEDURE [Setores_Inserir_Registro]
-@p1 varchar(255) = NULL,
+@Nome varchar(255) = NULL,
 @Codigo varchar(255) = NULL,
 @Config_Usuario_Nome varchar(255) = NULL,
-@p4 datetime = NULL
+@Data_Atualização datetime = NULL
 AS
-INSERT INTO [Setores] ([Codigo], [Config Usuario Nome]) VALUES (@Codigo, @Config_Usuario_Nome)
+INSERT INTO [Setores] ([Nome], [Codigo], [Config Usuario Nome], [Data Atualização]) VALUES (@Nome, @Codigo, @Config_Usuario_Nome, @Data_Atualização)
 GO
 CREATE PROCEDURE [Setores_Seleciona_Registro]
 @Codigo varchar(255) = NULL
 AS
 SELECT * FROM [Setores] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+GO
+CREATE PROCEDURE [Setores_Update_Registro]
+@Codigo varchar(255) = NULL,
+@Nome varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Config_Usuario_Nome varchar(255) = NULL
+AS
+UPDATE [Setores] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Config Usuario Nome] = @Config_Usuario_Nome WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [SetoresdeImpressaoRF_Seleciona]
 @valor varchar(255) = NULL
@@ -11567,16 +12038,16 @@ AS
 SELECT * FROM [Setores de Impressão RF]
 GO
 CREATE PROCEDURE [Status_Balcao_Delete]
-@p1 varchar(255) = NULL,
+@arz_Numero int = NULL,
 @arz_Terminal decimal(18,4) = NULL
 AS
-DELETE FROM [Status Balcao] WHERE [arz Terminal] = @arz_Terminal
+DELETE FROM [Status Balcao] WHERE [arz Numero] = @arz_Numero AND [arz Terminal] = @arz_Terminal
 GO
 CREATE PROCEDURE [Status_Balcao_Insert]
-@p1 varchar(255) = NULL,
+@arz_Numero int = NULL,
 @arz_Terminal decimal(18,4) = NULL
 AS
-INSERT INTO [Status Balcao] ([arz Terminal]) VALUES (@arz_Terminal)
+INSERT INTO [Status Balcao] ([arz Numero], [arz Terminal]) VALUES (@arz_Numero, @arz_Terminal)
 GO
 CREATE PROCEDURE [Status_CE_Insert]
 @Config_Loja int = NULL
@@ -11600,10 +12071,10 @@ AS
 DELETE FROM [Subgrupos Desconto] WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Inserir]
-@p1 varchar(255) = NULL,
+@Codigo_Desconto decimal(18,4) = NULL,
 @Subgrupo varchar(255) = NULL
 AS
-INSERT INTO [Subgrupos Desconto] ([Subgrupo]) VALUES (@Subgrupo)
+INSERT INTO [Subgrupos Desconto] ([Codigo Desconto], [Subgrupo]) VALUES (@Codigo_Desconto, @Subgrupo)
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Verifica_Cadastrado]
 @Codigo float = NULL
@@ -11611,16 +12082,16 @@ AS
 SELECT * FROM [Subgrupos Desconto] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
 GO
 CREATE PROCEDURE [Table_Live_Delete]
-@p1 varchar(255) = NULL,
+@Numero_Cupom int = NULL,
 @Numero_Caixa int = NULL,
 @Day_Caixa datetime = NULL,
 @Numero_Loja int = NULL,
 @Cupom_Reenvio bit = NULL
 AS
-DELETE FROM [Table Live] WHERE [Numero Caixa] = @Numero_Caixa AND [Day Caixa] = @Day_Caixa AND [Numero Loja] = @Numero_Loja AND [Cupom Reenvio] = @Cupom_Reenvio
+DELETE FROM [Table Live] WHERE [Numero Cupom] = @Numero_Cupom AND [Numero Caixa] = @Numero_Caixa AND [Day Caixa] = @Day_Caixa AND [Numero Loja] = @Numero_Loja AND [Cupom Reenvio] = @Cupom_Reenvio
 GO
 CREATE PROCEDURE [Table_Live_Insert]
-@p1 varchar(255) = NULL,
+@Numero_Cupom int = NULL,
 @Nome_Computador varchar(255) = NULL,
 @Cancelado bit = NULL,
 @Day_Caixa datetime = NULL,
@@ -11630,7 +12101,7 @@ CREATE PROCEDURE [Table_Live_Insert]
 @Cx_Unifixado decimal(18,4) = NULL,
 @guid_Venda_Gravar varchar(255) = NULL
 AS
-INSERT INTO [Table Live] ([Nome Computador], [Cancelado], [Day Caixa], [Numero Caixa], [Numero Loja], [Cupom Reenvio], [Cx Unifixado], [guid Venda Gravar]) VALUES (@Nome_Computador, @Cancelado, @Day_Caixa, @Numero_Caixa, @Numero_Loja, @Cupom_Reenvio, @Cx_Unifixado, @guid_Venda_Gravar)
+INSERT INTO [Table Live] ([Numero Cupom], [Nome Computador], [Cancelado], [Day Caixa], [Numero Caixa], [Numero Loja], [Cupom Reenvio], [Cx Unifixado], [guid Venda Gravar]) VALUES (@Numero_Cupom, @Nome_Computador, @Cancelado, @Day_Caixa, @Numero_Caixa, @Numero_Loja, @Cupom_Reenvio, @Cx_Unifixado, @guid_Venda_Gravar)
 GO
 CREATE PROCEDURE [Table_Live_Select]
 @Function varchar(255) = NULL
@@ -11638,14 +12109,14 @@ AS
 SELECT * FROM [Table Live]
 GO
 CREATE PROCEDURE [Table_Live_Update]
-@p1 varchar(255) = NULL,
+@Numero_Cupom int = NULL,
 @exp_Live bit = NULL,
 @Table_Comp bit = NULL,
 @Numero_Caixa int = NULL,
 @Day_Caixa datetime = NULL,
 @Numero_Loja int = NULL
 AS
-UPDATE [Table Live] SET [exp Live] = @exp_Live, [Table Comp] = @Table_Comp, [Day Caixa] = @Day_Caixa WHERE [Numero Caixa] = @Numero_Caixa AND [Numero Loja] = @Numero_Loja
+UPDATE [Table Live] SET [exp Live] = @exp_Live, [Table Comp] = @Table_Comp, [Day Caixa] = @Day_Caixa WHERE [Numero Cupom] = @Numero_Cupom AND [Numero Caixa] = @Numero_Caixa AND [Numero Loja] = @Numero_Loja
 GO
 CREATE PROCEDURE [TEFADM_Select]
 AS
@@ -11661,25 +12132,34 @@ AS
 DELETE FROM [Terminal IP] WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Terminal_IP_Inserir_Registro]
-@p1 varchar(255) = NULL,
+@Nome varchar(255) = NULL,
 @Codigo varchar(255) = NULL,
 @Config_Usuario_Nome varchar(255) = NULL,
-@p4 datetime = NULL
+@Data_Atualização datetime = NULL
 AS
-INSERT INTO [Terminal IP] ([Codigo], [Config Usuario Nome]) VALUES (@Codigo, @Config_Usuario_Nome)
+INSERT INTO [Terminal IP] ([Nome], [Codigo], [Config Usuario Nome], [Data Atualização]) VALUES (@Nome, @Codigo, @Config_Usuario_Nome, @Data_Atualização)
 GO
 CREATE PROCEDURE [Terminal_IP_Seleciona_Registro]
 @Codigo varchar(255) = NULL
 AS
 SELECT * FROM [Terminal IP] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
 GO
+CREATE PROCEDURE [Terminal_IP_Update_Registro]
+@Codigo varchar(255) = NULL,
+@Nome varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Config_Usuario_Nome varchar(255) = NULL
+AS
+UPDATE [Terminal IP] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Config Usuario Nome] = @Config_Usuario_Nome WHERE [Codigo] = @Codigo
+GO
 CREATE PROCEDURE [Ticket_1a1_ECF_Insert]
 @Nº_Ticket decimal(18,4) = NULL,
 @NomeProduto varchar(255) = NULL,
 @Query varchar(255) = NULL,
-@booleano bit = NULL
+@booleano bit = NULL,
+@Nº_Terminal int = NULL
 AS
-INSERT INTO [Ticket 1a1 ECF] ([Nº Ticket]) VALUES (@Nº_Ticket)
+INSERT INTO [Ticket 1a1 ECF] ([Nº Ticket], [Nº Terminal]) VALUES (@Nº_Ticket, @Nº_Terminal)
 GO
 CREATE PROCEDURE [Ticket_1a1_ECF_Limpa]
 @Nº_Terminal int = NULL
@@ -11702,30 +12182,30 @@ AS
 DELETE FROM [Tickets] WHERE [Código Ticket] = @Código_Ticket
 GO
 CREATE PROCEDURE [Tickets_Filtra_Grade_Numerico]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @ConfigLoja decimal(18,4) = NULL
 AS
 SELECT * FROM [Tickets]
 GO
 CREATE PROCEDURE [Tickets_Filtra_Grade_Texto]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @ConfigLoja decimal(18,4) = NULL
 AS
 SELECT * FROM [Tickets]
 GO
 CREATE PROCEDURE [Tickets_Inserir_Registro]
-@p1 varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Nome_Ticket varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @NDias decimal(18,4) = NULL,
 @DescontoOperadora decimal(18,4) = NULL,
-@DiaSemanaDeposito varchar(255) = NULL,
+@Dia_da_Semana int = NULL,
 @Taxa_Bancária decimal(18,4) = NULL,
 @ConfigLoja decimal(18,4) = NULL,
 @GUID varchar(255) = NULL
 AS
-INSERT INTO [Tickets] ([Taxa Bancária]) VALUES (@Taxa_Bancária)
+INSERT INTO [Tickets] ([Nome Ticket], [Operador], [Dia da Semana], [Taxa Bancária]) VALUES (@Nome_Ticket, @Operador, @Dia_da_Semana, @Taxa_Bancária)
 GO
 CREATE PROCEDURE [Tickets_Seleciona_Registro]
 @Codigo float = NULL,
@@ -11740,17 +12220,17 @@ AS
 SELECT * FROM [Tickets] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
 GO
 CREATE PROCEDURE [Tickets_Update_Registro]
-@p1 varchar(255) = NULL,
-@p2 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@Nome_Ticket varchar(255) = NULL,
+@Data_Atualização datetime = NULL,
+@Operador varchar(255) = NULL,
 @NDias decimal(18,4) = NULL,
 @DescontoOperadora decimal(18,4) = NULL,
-@DiaSemanaDeposito varchar(255) = NULL,
+@Dia_da_Semana int = NULL,
 @Taxa_Bancária decimal(18,4) = NULL,
 @Código_Ticket decimal(18,4) = NULL,
 @ConfigLoja decimal(18,4) = NULL
 AS
-UPDATE [Tickets] SET [Taxa Bancária] = @Taxa_Bancária WHERE [Código Ticket] = @Código_Ticket
+UPDATE [Tickets] SET [Nome Ticket] = @Nome_Ticket, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Dia da Semana] = @Dia_da_Semana, [Taxa Bancária] = @Taxa_Bancária WHERE [Código Ticket] = @Código_Ticket
 GO
 CREATE PROCEDURE [TimesFutebol_CarregaGrade]
 @p1 varchar(255) = NULL,
@@ -11782,14 +12262,14 @@ AS
 INSERT INTO [Tipo Midia] ([TipoMidia]) VALUES (@TipoMidia)
 GO
 CREATE PROCEDURE [TIPONF_CFOP_Listar]
-@tipoDaNota varchar(255) = NULL
+@ID_TIPO_NOTA int = NULL
 AS
-SELECT * FROM [TIPONF_CFOP]
+SELECT * FROM [TIPONF_CFOP] WHERE (@ID_TIPO_NOTA IS NULL OR [ID_TIPO_NOTA] = @ID_TIPO_NOTA)
 GO
 CREATE PROCEDURE [TIPONF_CFOP_Update]
-@p1 varchar(255) = NULL,
+@ID_TIPO_NOTA int = NULL,
 @p2 varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@OPERADOR varchar(255) = NULL,
 @GetSelectedValue varchar(255) = NULL,
 @GetSelectedValue2 varchar(255) = NULL,
 @GetSelectedValue3 varchar(255) = NULL,
@@ -11802,11 +12282,11 @@ CREATE PROCEDURE [TIPONF_CFOP_Update]
 @Obj_RealizarRecebimentoChk bit = NULL,
 @Obj_CancelarContasAPagarChk bit = NULL,
 @Obj_EfetuarCreditoContaClienteChk bit = NULL,
-@cBoxTipoDocumento varchar(255) = NULL,
+@TipoDocumento varchar(255) = NULL,
 @rBtnPrecoCusto varchar(255) = NULL,
 @InfAdicFisco varchar(255) = NULL,
 @GetSelectedValue4 varchar(255) = NULL,
-@cBoxFinalidadeNFe decimal(18,4) = NULL,
+@FinalidadeNFe decimal(18,4) = NULL,
 @TributadoPISCOFINS bit = NULL,
 @CST_PIS varchar(255) = NULL,
 @TipoCalculoPIS int = NULL,
@@ -11817,16 +12297,16 @@ CREATE PROCEDURE [TIPONF_CFOP_Update]
 @AliquotaCOFINSPer decimal(18,4) = NULL,
 @AliquotaCOFINSValor decimal(18,4) = NULL
 AS
-UPDATE [TIPONF_CFOP] SET [Tributado] = @Tributado, [TributadoPISCOFINS] = @TributadoPISCOFINS, [CST_PIS] = @CST_PIS, [TipoCalculoPIS] = @TipoCalculoPIS, [AliquotaPISPer] = @AliquotaPISPer, [AliquotaPISValor] = @AliquotaPISValor, [CST_COFINS] = @CST_COFINS, [TipoCalculoCOFINS] = @TipoCalculoCOFINS, [AliquotaCOFINSPer] = @AliquotaCOFINSPer, [AliquotaCOFINSValor] = @AliquotaCOFINSValor WHERE [COD_CST] = @COD_CST
+UPDATE [TIPONF_CFOP] SET [OPERADOR] = @OPERADOR, [Tributado] = @Tributado, [FinalidadeNFe] = @FinalidadeNFe, [TributadoPISCOFINS] = @TributadoPISCOFINS, [CST_PIS] = @CST_PIS, [TipoCalculoPIS] = @TipoCalculoPIS, [AliquotaPISPer] = @AliquotaPISPer, [AliquotaPISValor] = @AliquotaPISValor, [CST_COFINS] = @CST_COFINS, [TipoCalculoCOFINS] = @TipoCalculoCOFINS, [AliquotaCOFINSPer] = @AliquotaCOFINSPer, [AliquotaCOFINSValor] = @AliquotaCOFINSValor WHERE [ID_TIPO_NOTA] = @ID_TIPO_NOTA AND [COD_CST] = @COD_CST
 GO
 CREATE PROCEDURE [TOTALIZADOR_ICMS_Verificar]
-@p1 varchar(255) = NULL,
+@CodigoProduto decimal(18,4) = NULL,
 @Loja int = NULL
 AS
 SELECT * FROM [Totalizador Local] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Transferencia_Mesa_ECF_Insert]
-@p1 varchar(255) = NULL,
+@Origem decimal(18,4) = NULL,
 @Destino decimal(18,4) = NULL,
 @Codigo decimal(18,4) = NULL,
 @Quantidade decimal(18,4) = NULL,
@@ -11842,7 +12322,7 @@ AS
 INSERT INTO [Transferencia Mesa ECF] ([Quantidade], [Preço], [Loja], [Nº Caixa]) VALUES (@Quantidade, @Preço, @Loja, @Nº_Caixa)
 GO
 CREATE PROCEDURE [Transferencia_Mesa_Local_Insert]
-@p1 varchar(255) = NULL,
+@Origem decimal(18,4) = NULL,
 @Destino decimal(18,4) = NULL,
 @Codigo decimal(18,4) = NULL,
 @Quantidade decimal(18,4) = NULL,
@@ -11862,7 +12342,7 @@ AS
 INSERT INTO [Transferencia Mesa] ([Quantidade], [Preço], [Loja], [Código Produto]) VALUES (@Quantidade, @Preço, @Loja, @Código_Produto)
 GO
 CREATE PROCEDURE [TransferenciaEstoques_Insert]
-@p1 varchar(255) = NULL,
+@Código_Produto float = NULL,
 @Quantidade decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @Valor decimal(18,4) = NULL,
@@ -11873,19 +12353,19 @@ CREATE PROCEDURE [TransferenciaEstoques_Insert]
 @Código_Estoque_Origem decimal(18,4) = NULL,
 @Código_Estoque_Destino decimal(18,4) = NULL,
 @Perdas varchar(255) = NULL,
-@Transferência decimal(18,4) = NULL,
+@Transferência bit = NULL,
 @Composto bit = NULL,
-@Almoxarifado decimal(18,4) = NULL,
-@Processamento decimal(18,4) = NULL,
+@Almoxarifado bit = NULL,
+@Processamento bit = NULL,
 @Loja_Destino varchar(255) = NULL,
 @Transferência_Loja int = NULL,
 @arzMotivo varchar(255) = NULL,
-@Almoxarifado_Composto decimal(18,4) = NULL,
-@AlmoxarifadoParteComposto bit = NULL,
+@Almoxarifado_Composto bit = NULL,
+@Parte_Composto bit = NULL,
 @MotivoDesperdicio varchar(255) = NULL,
 @OperadorDesperdicio varchar(255) = NULL
 AS
-INSERT INTO [Transferencia Estoques] ([Quantidade], [Preço], [Valor], [Operador], [Loja], [Código Transferencia], [Código Estoque Origem], [Código Estoque Destino], [Perdas], [Transferência], [Almoxarifado], [Processamento], [Loja Destino], [Transferência Loja], [Almoxarifado Composto]) VALUES (@Quantidade, @Preço, @Valor, @Operador, @Loja, @Código_Transferencia, @Código_Estoque_Origem, @Código_Estoque_Destino, @Perdas, @Transferência, @Almoxarifado, @Processamento, @Loja_Destino, @Transferência_Loja, @Almoxarifado_Composto)
+INSERT INTO [Transferencia Estoques] ([Código Produto], [Quantidade], [Preço], [Valor], [Operador], [Loja], [Código Transferencia], [Código Estoque Origem], [Código Estoque Destino], [Perdas], [Transferência], [Almoxarifado], [Processamento], [Loja Destino], [Transferência Loja], [Almoxarifado Composto], [Parte Composto]) VALUES (@Código_Produto, @Quantidade, @Preço, @Valor, @Operador, @Loja, @Código_Transferencia, @Código_Estoque_Origem, @Código_Estoque_Destino, @Perdas, @Transferência, @Almoxarifado, @Processamento, @Loja_Destino, @Transferência_Loja, @Almoxarifado_Composto, @Parte_Composto)
 GO
 CREATE PROCEDURE [Unidades_Carrega]
 @p1 decimal(18,4) = NULL
@@ -11897,10 +12377,16 @@ AS
 DELETE FROM [Unidades]
 GO
 CREATE PROCEDURE [Unidades_Filtra]
-@cBoxPesquisa varchar(255) = NULL,
+@Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Unidades]
+GO
+CREATE PROCEDURE [Unidades_Inserir]
+@unidade varchar(255) = NULL,
+@descritivo varchar(255) = NULL
+AS
+INSERT INTO [Unidades] ([unidade]) VALUES (@unidade)
 GO
 CREATE PROCEDURE [Unidades_Repetido]
 AS
@@ -11937,7 +12423,7 @@ AS
 SELECT * FROM [Movimentação]
 GO
 CREATE PROCEDURE [Vendas_Deleta_Produto_Movimentacao]
-@p1 varchar(255) = NULL,
+@arzMesa decimal(18,4) = NULL,
 @Contador int = NULL,
 @Encerrado bit = NULL,
 @EspecialDelete bit = NULL
@@ -11945,7 +12431,7 @@ AS
 DELETE FROM [Movimentação] WHERE [Contador] = @Contador AND [Encerrado] = @Encerrado
 GO
 CREATE PROCEDURE [Vendas_Especiais_Insert]
-@p1 varchar(255) = NULL,
+@arzMesa decimal(18,4) = NULL,
 @Código_Produto float = NULL,
 @Quantidade decimal(18,4) = NULL,
 @arzCount decimal(18,4) = NULL,
@@ -11980,11 +12466,11 @@ CREATE PROCEDURE [Vendas_Geral_Inserir_Produto]
 @Forma_Pagamento_16 varchar(255) = NULL,
 @Operador_17 varchar(255) = NULL,
 @Terminal_18 int = NULL,
-@1_3_19 decimal(18,4) = NULL,
+@1_3_19 bit = NULL,
 @Composição_20 varchar(255) = NULL,
 @Contador_Inteiros_21 int = NULL,
-@Cobrar_Serviço_22 decimal(18,4) = NULL,
-@Cobrar_Consumação_23 decimal(18,4) = NULL,
+@Cobrar_Serviço_22 bit = NULL,
+@Cobrar_Consumação_23 bit = NULL,
 @Imposto_24 decimal(18,4) = NULL,
 @Pontos_25 decimal(18,4) = NULL,
 @Tributo_26 decimal(18,4) = NULL,
@@ -11998,7 +12484,7 @@ CREATE PROCEDURE [Vendas_Geral_Inserir_Produto]
 @Controle_34 int = NULL,
 @Troco_35 decimal(18,4) = NULL,
 @Valor_Desconto_36 decimal(18,4) = NULL,
-@Retirada_Balcão_37 decimal(18,4) = NULL,
+@Retirada_Balcão_37 bit = NULL,
 @Horario_Previsto_38 datetime = NULL,
 @Baixa_de_Estoque_39 bit = NULL,
 @Tablita_40 bit = NULL,
@@ -12010,7 +12496,7 @@ CREATE PROCEDURE [Vendas_Geral_Inserir_Produto]
 @Impresso_Pendente_46 bit = NULL,
 @Data_Movimento_ECF_47 datetime = NULL,
 @Mesa_Antes_Tranferencia_48 int = NULL,
-@Capturado_49 decimal(18,4) = NULL,
+@Capturado_49 bit = NULL,
 @Preco_Original_50 decimal(18,4) = NULL,
 @Quantidade_Original_51 decimal(18,4) = NULL,
 @Adicional_52 bit = NULL,
@@ -12041,17 +12527,17 @@ CREATE PROCEDURE [Vendas_Geral_Inserir_Produto]
 @PagoOnline decimal(18,4) = NULL,
 @ImprimirItem bit = NULL
 AS
-INSERT INTO [Movimentação] ([MESA], [Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Comanda], [Situação], [Local Impressão], [Observação], [Período], [Hora], [Observação Entrega], [telefone], [nomeCliente], [Forma Pagamento], [Operador], [Terminal], [1/3], [Composição], [Contador Inteiros], [Cobrar Serviço], [Cobrar Consumação], [Imposto], [Pontos], [Tributo], [Setor], [Promotor], [Créditos], [Taxa Entrega], [Impresso Fiscal], [Serie Fiscal], [Código Cliente], [Controle], [Troco], [Valor Desconto], [Retirada Balcão], [Horario Previsto], [Baixa de Estoque], [Tablita], [Mesa Original], [Numero Sequencia], [Gerado], [Loja Cliente], [ECF], [Impresso Pendente], [Data Movimento ECF], [Mesa Antes Tranferencia], [Capturado], [Preço Original], [Quantidade Original], [Adicional], [Código Adicional], [AdicionalMinimol], [cpfSocioTorcedor], [descontoSocioTorcedor], [eIngresso], [CPFCNPJ], [nomeCliente], [numPedido], [Encerrado], [nomeClientePendente], [StatusPedido], [GuidNfe], [GuidAdicional], [Cod_ProdutoHappyHour], [Formulario], [guidVenda], [AcrescimoFracionado], [SubTotalItem], [TaxaServicoItem], [IdFracao], [PrecoPromocional], [CpfNoCupomFiscal], [CodigoIntegracao], [CodigoExterno], [PagoOnline], [ImprimirItem]) VALUES (@Mesa_1, @Garçom_2, @Código_Produto_3, @Nome_Produto_4, @Quantidade_5, @Preço_6, @Comanda_7, @Situação_8, @Local_Impressão_9, @Observação_10, @Período_11, @Hora_12, @Observação_Entrega_13, @Telefone_14, @Nome_Cliente_15, @Forma_Pagamento_16, @Operador_17, @Terminal_18, @1_3_19, @Composição_20, @Contador_Inteiros_21, @Cobrar_Serviço_22, @Cobrar_Consumação_23, @Imposto_24, @Pontos_25, @Tributo_26, @Setor_27, @Promotor_28, @Créditos_29, @Taxa_Entrega_30, @Impresso_Fiscal_31, @Serie_Fiscal_32, @Código_Cliente_33, @Controle_34, @Troco_35, @Valor_Desconto_36, @Retirada_Balcão_37, @Horario_Previsto_38, @Baixa_de_Estoque_39, @Tablita_40, @MesaOriginal_41, @Numero_Sequencia_42, @Gerado, @Loja_Cliente_44, @ECF_45, @Impresso_Pendente_46, @Data_Movimento_ECF_47, @Mesa_Antes_Tranferencia_48, @Capturado_49, @Preco_Original_50, @Quantidade_Original_51, @Adicional_52, @Código_Adicional_53, @AdicionalMinimol_54, @cpfSocioTorcedor_55, @descontoSocioTorcedor_56, @eIngresso_57, @cpfCnpj_58, @nomeCliente_59, @numPedido_62, @Encerrado_63, @nomeClientePendente_64, @StatusPedido_65, @GuidNfe_60, @GuidAdicional, @Cod_ProdutoHappyHour, @Formulario, @GuidVenda, @AcrescimoFracionado, @SubTotalItem, @TaxaServicoItem, @IdFracao, @PrecoPromocional, @CpfNoCupomFiscal, @CodigoIntegracao, @CodigoExterno, @PagoOnline, @ImprimirItem)
+INSERT INTO [Movimentação] ([MESA], [Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Comanda], [Situação], [Local Impressão], [Observação], [Período], [Hora], [Observação Entrega], [telefone], [nomeCliente], [Forma Pagamento], [Operador], [Terminal], [1/3], [Composição], [Contador Inteiros], [Cobrar Serviço], [Cobrar Consumação], [Imposto], [Pontos], [Tributo], [Setor], [Promotor], [Créditos], [Taxa Entrega], [Impresso Fiscal], [Serie Fiscal], [Código Cliente], [Controle], [Troco], [Valor Desconto], [Retirada Balcão], [Horario Previsto], [Baixa de Estoque], [Tablita], [Mesa Original], [Numero Sequencia], [Gerado], [Loja Cliente], [ECF], [Impresso Pendente], [Data Movimento ECF], [Mesa Antes Tranferencia], [Capturado], [Preço Original], [Quantidade Original], [Adicional], [Código Adicional], [AdicionalMinimol], [cpfSocioTorcedor], [descontoSocioTorcedor], [eIngresso], [CPFCNPJ], [nomeCliente], [numPedido], [Encerrado], [Nome Balcão Pendente], [StatusPedido], [GuidNfe], [GuidAdicional], [Cod_ProdutoHappyHour], [Formulario], [guidVenda], [AcrescimoFracionado], [SubTotalItem], [TaxaServicoItem], [IdFracao], [PrecoPromocional], [CpfNoCupomFiscal], [CodigoIntegracao], [CodigoExterno], [PagoOnline], [ImprimirItem]) VALUES (@Mesa_1, @Garçom_2, @Código_Produto_3, @Nome_Produto_4, @Quantidade_5, @Preço_6, @Comanda_7, @Situação_8, @Local_Impressão_9, @Observação_10, @Período_11, @Hora_12, @Observação_Entrega_13, @Telefone_14, @Nome_Cliente_15, @Forma_Pagamento_16, @Operador_17, @Terminal_18, @1_3_19, @Composição_20, @Contador_Inteiros_21, @Cobrar_Serviço_22, @Cobrar_Consumação_23, @Imposto_24, @Pontos_25, @Tributo_26, @Setor_27, @Promotor_28, @Créditos_29, @Taxa_Entrega_30, @Impresso_Fiscal_31, @Serie_Fiscal_32, @Código_Cliente_33, @Controle_34, @Troco_35, @Valor_Desconto_36, @Retirada_Balcão_37, @Horario_Previsto_38, @Baixa_de_Estoque_39, @Tablita_40, @MesaOriginal_41, @Numero_Sequencia_42, @Gerado, @Loja_Cliente_44, @ECF_45, @Impresso_Pendente_46, @Data_Movimento_ECF_47, @Mesa_Antes_Tranferencia_48, @Capturado_49, @Preco_Original_50, @Quantidade_Original_51, @Adicional_52, @Código_Adicional_53, @AdicionalMinimol_54, @cpfSocioTorcedor_55, @descontoSocioTorcedor_56, @eIngresso_57, @cpfCnpj_58, @nomeCliente_59, @numPedido_62, @Encerrado_63, @nomeClientePendente_64, @StatusPedido_65, @GuidNfe_60, @GuidAdicional, @Cod_ProdutoHappyHour, @Formulario, @GuidVenda, @AcrescimoFracionado, @SubTotalItem, @TaxaServicoItem, @IdFracao, @PrecoPromocional, @CpfNoCupomFiscal, @CodigoIntegracao, @CodigoExterno, @PagoOnline, @ImprimirItem)
 GO
 CREATE PROCEDURE [Vendas_Geral_Troca_Preco_Maior]
-@p1 varchar(255) = NULL,
 @LeLista decimal(18,4) = NULL,
+@LeLista2 decimal(18,4) = NULL,
 @PrecoUnitario decimal(18,4) = NULL
 AS
 SELECT * FROM [Movimentação]
 GO
 CREATE PROCEDURE [Vendas_Geral_Troca_Qtde]
-@p1 varchar(255) = NULL,
+@arzMesa decimal(18,4) = NULL,
 @arzCodigo decimal(18,4) = NULL,
 @arzCount decimal(18,4) = NULL,
 @arzQuantidade decimal(18,4) = NULL,
@@ -12060,6 +12546,24 @@ CREATE PROCEDURE [Vendas_Geral_Troca_Qtde]
 @orgQuantidade decimal(18,4) = NULL
 AS
 SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Vendas_Geral_Update_Produto]
+@MESA int = NULL,
+@CodigoAntigo decimal(18,4) = NULL,
+@Terminal int = NULL,
+@Inteiro decimal(18,4) = NULL,
+@CodigoNovo decimal(18,4) = NULL,
+@Produto varchar(255) = NULL,
+@Preço decimal(18,4) = NULL,
+@Impressora varchar(255) = NULL,
+@Servico bit = NULL,
+@Consumação varchar(255) = NULL,
+@Imposto decimal(18,4) = NULL,
+@Ponto decimal(18,4) = NULL,
+@Tributo decimal(18,4) = NULL,
+@Credito decimal(18,4) = NULL
+AS
+UPDATE [Movimentação] SET [Terminal] = @Terminal, [Produto] = @Produto, [Preço] = @Preço, [Consumação] = @Consumação, [Imposto] = @Imposto, [Tributo] = @Tributo WHERE [MESA] = @MESA
 GO
 CREATE PROCEDURE [Vendas_Seleciona_Infos_Cartao_Gerado]
 @ds_auxiliar_1 varchar(255) = NULL
