@@ -297,7 +297,7 @@ class TdsParametros
             case 0x7A: return (BitConverter.ToInt32(b) / 10000m, "money");
             case 0x3C: return (((long)BitConverter.ToInt32(b) << 32 | BitConverter.ToUInt32(b, 4)) / 10000m, "money");
             case 0x3A: return (new DateTime(1900, 1, 1).AddDays(BitConverter.ToUInt16(b)).AddMinutes(BitConverter.ToUInt16(b, 2)), "datetime");
-            case 0x3D: return (new DateTime(1900, 1, 1).AddDays(BitConverter.ToInt32(b)).AddTicks((long)Math.Round(BitConverter.ToUInt32(b, 4) * (TimeSpan.TicksPerMillisecond * 10 / 3.0))), "datetime");
+            case 0x3D: return (new DateTime(1900, 1, 1).AddDays(BitConverter.ToInt32(b)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(b, 4) * 10 / 3.0)), "datetime");
             default: return (new Guid(b), "uniqueidentifier");
         }
     }

@@ -343,7 +343,7 @@ class Tradutor : TSqlFragmentVisitor
             "STR" => () => $"LPAD(FORMAT({A(0)}, {(a.Count > 2 ? A(2) : "0")}, 'en_US'), {(a.Count > 1 ? A(1) : "10")}, ' ')",
             "ISNUMERIC" => () => $"(CAST({A(0)} AS CHAR) REGEXP '^ *[-+]?([0-9]+[.]?[0-9]*|[.][0-9]+) *$')",
             "ISDATE" => () => $"(CAST({A(0)} AS DATETIME) IS NOT NULL)",
-            "DB_NAME" when a.Count == 0 => () => "DATABASE()",
+            "DB_NAME" when a.Count == 0 => () => L(ex.Banco),
             "SUSER_SNAME" or "SUSER_NAME" or "SYSTEM_USER" => () => "'sa'",
             "USER_NAME" => () => "'dbo'",
             "HOST_NAME" => () => L(Environment.MachineName),
