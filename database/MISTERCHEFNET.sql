@@ -31,26 +31,10 @@ CREATE TABLE [Adicionais] (
 [a] varchar(100) NULL,
 [importação] int NULL,
 [Adicionais] varchar(100) NULL,
-[Contador Inteiros] int NULL,
-[GuidVenda] varchar(50) NULL,
-[Local Impressão] varchar(100) NULL,
-[Nome Produto] varchar(100) NULL,
-[Preço] decimal(18,4) NULL,
-[Quantidade] decimal(18,4) NULL,
-[Tipo] int NULL,
 CONSTRAINT [PK_Adicionais] PRIMARY KEY ([Contador])
 )
 GO
 CREATE TABLE [Adicional] (
-[Codigo Produto] float NULL,
-[Codigo Especial] int NULL,
-[Loja] int NULL,
-[Operador] varchar(100) NULL,
-[Atualiza Data] datetime NULL,
-[Codigo Origem] int NULL,
-[Codigo] float NULL,
-[Codigo Composto] int NULL,
-[Config Loja] int NULL,
 [Código Adicional] int NULL,
 [Abate Produto Happy Hour] varchar(100) NULL,
 [Atualizacao Preço] decimal(18,4) NULL,
@@ -104,6 +88,7 @@ CREATE TABLE [Adicional] (
 [Nome Produto] varchar(100) NULL,
 [Novo Preço] decimal(18,4) NULL,
 [Não Exibir no Cardápio] bit NULL DEFAULT 0,
+[Operador] varchar(100) NULL,
 [Ordem Mais Vendidos] int NULL,
 [Ordem Touch] int NULL,
 [Periodicidade Inventario] varchar(100) NULL,
@@ -187,7 +172,12 @@ CREATE TABLE [Adicional] (
 [PIS_valor] decimal(18,4) NULL,
 [Quantidade Minima Adicionais] decimal(18,4) NULL,
 [TIPO_ITEM] int NULL,
-[UtilizaCodigoBarras] int NULL
+[UtilizaCodigoBarras] int NULL,
+[Codigo Especial] int NULL,
+[Loja] int NULL,
+[Atualiza Data] datetime NULL,
+[Codigo Origem] int NULL,
+[Codigo Composto] int NULL
 )
 GO
 CREATE TABLE [ALIQUOTA] (
@@ -249,9 +239,6 @@ CREATE TABLE [Bairros] (
 )
 GO
 CREATE TABLE [Balcao Pendente] (
-[Cupom] decimal(18,4) NULL,
-[arz Destino] decimal(18,4) NULL,
-[Cupom Tela Balcao] decimal(18,4) NULL,
 [Contador Inteiros] int NULL,
 [Código Produto] float NULL,
 [Impresso] bit NULL DEFAULT 0,
@@ -268,9 +255,12 @@ CREATE TABLE [Balcao Pendente] (
 [Valor Desconto] decimal(18,4) NULL,
 [cpfSocioTorcedor] varchar(20) NULL,
 [descontoSocioTorcedor] decimal(18,4) NULL,
+[Cupom] decimal(18,4) NULL,
+[arz Destino] decimal(18,4) NULL,
+[Cupom Tela Balcao] decimal(18,4) NULL,
 [Then] varchar(100) NULL,
 [arz Numero Cupom] decimal(18,4) NULL,
-[Tipo Busca] varchar(100) NULL,
+[Tipo Busca] int NULL,
 [Busca Input] varchar(100) NULL,
 [Texto Busca] varchar(255) NULL,
 [Tipofiltro] bit NULL DEFAULT 0
@@ -308,12 +298,34 @@ CREATE TABLE [Cadastro Portaria] (
 [Operador] varchar(100) NULL,
 [Quantidade] decimal(18,4) NULL,
 [Preço] decimal(18,4) NULL,
+[Bairro] varchar(100) NULL,
+[CGC] varchar(100) NULL,
+[CPF] varchar(20) NULL,
+[Cartão de Crédito] decimal(18,4) NULL,
+[Cheque Sem Fundo] decimal(18,4) NULL,
+[Cliente Especial] varchar(100) NULL,
+[Complemento] varchar(255) NULL,
+[Código Cliente] int NULL,
+[Data Nascimento] datetime NULL,
+[Endereço] varchar(255) NULL,
+[Nome Cliente] varchar(100) NULL,
+[Numero] int NULL,
+[Não aceitar Pendura] bit NULL DEFAULT 0,
+[Observação Bloqueio] varchar(255) NULL,
+[Pontos] decimal(18,4) NULL,
+[Taxa Entrega] decimal(18,4) NULL,
+[Telefone] varchar(20) NULL,
+[Texto Sugestão] varchar(255) NULL,
+[Cidade] varchar(100) NULL,
+[Estado] varchar(50) NULL,
+[CpfNoCupomFiscalFidelidade] varchar(20) NULL,
+[FidelidadeWeb] varchar(100) NULL,
+[Tipo_Pessoa] int NULL,
+[CEP] varchar(10) NULL,
 [Nome] varchar(100) NULL,
 [DDD] varchar(100) NULL,
-[Telefone] varchar(20) NULL,
 [Formata Texto Dados Minusculo] varchar(255) NULL,
 [RG] varchar(20) NULL,
-[Data Nascimento] datetime NULL,
 [Mala Direta] bit NULL DEFAULT 0,
 [Homem] bit NULL DEFAULT 0,
 [Loja] int NULL,
@@ -323,13 +335,12 @@ CREATE TABLE [Cadastro Portaria] (
 [Cartao] decimal(18,4) NULL,
 [Nascimento] datetime NULL,
 [Limite] decimal(18,4) NULL,
-[Cliente] varchar(100) NULL,
 [VIP] bit NULL DEFAULT 0,
 [Consumacao] bit NULL DEFAULT 0,
 [Cons Homem] decimal(18,4) NULL,
 [Cons Mulher] decimal(18,4) NULL,
 [Liberado] bit NULL DEFAULT 0,
-[Terminal Numero] varchar(100) NULL,
+[Terminal Numero] int NULL,
 [Consumacao1] decimal(18,4) NULL,
 [Lj Cliente] decimal(18,4) NULL,
 [Pre Pago] bit NULL DEFAULT 0,
@@ -337,10 +348,8 @@ CREATE TABLE [Cadastro Portaria] (
 [Ativado] bit NULL DEFAULT 0,
 [Campo BD] varchar(100) NULL,
 [Texto Busca] varchar(255) NULL,
-[item Busca Loja] int NULL,
 [My Texto SQL] varchar(255) NULL,
 [Input Dado] varchar(100) NULL,
-[Config Loja] int NULL,
 [Nome Campo] varchar(100) NULL,
 [Busca] varchar(100) NULL,
 [Modo Busca Tela] varchar(100) NULL,
@@ -348,40 +357,12 @@ CREATE TABLE [Cadastro Portaria] (
 [SQL] text NULL,
 [criterio] varchar(100) NULL,
 [Campo Busca] varchar(100) NULL,
-[codigo Loja] int NULL,
-[tipo] int NULL,
-[Bairro] varchar(100) NULL,
-[CGC] varchar(100) NULL,
-[CPF] varchar(20) NULL,
-[Cartão de Crédito] decimal(18,4) NULL,
-[Cheque Sem Fundo] decimal(18,4) NULL,
-[Cliente Especial] varchar(100) NULL,
-[Complemento] varchar(255) NULL,
-[Código Cliente] int NULL,
-[Endereço] varchar(255) NULL,
-[Nome Cliente] varchar(100) NULL,
-[Numero] int NULL,
-[Não aceitar Pendura] bit NULL DEFAULT 0,
-[Observação Bloqueio] varchar(255) NULL,
-[Pontos] decimal(18,4) NULL,
-[Taxa Entrega] decimal(18,4) NULL,
-[Texto Sugestão] varchar(255) NULL,
-[Cidade] varchar(100) NULL,
-[Estado] varchar(50) NULL,
-[CpfNoCupomFiscalFidelidade] varchar(20) NULL,
-[FidelidadeWeb] varchar(100) NULL,
-[Tipo_Pessoa] int NULL,
-[CEP] varchar(10) NULL
+[tipo] int NULL
 )
 GO
 CREATE TABLE [Cadastro Ruas] (
-[Bairro] varchar(100) NULL,
+[BAIRRO] varchar(100) NULL,
 [CEP] varchar(10) NULL,
-[RD ColReg] varchar(100) NULL,
-[C Texto] varchar(255) NULL,
-[Config Usuario Nome] varchar(100) NULL,
-[null] varchar(100) NULL,
-[Codigo] float NULL,
 [CIDADE] varchar(100) NULL,
 [Contador] int IDENTITY(1,1) NOT NULL,
 [NOME_RUA] varchar(100) NULL,
@@ -392,8 +373,12 @@ CREATE TABLE [Cadastro Ruas] (
 [UF] varchar(2) NULL,
 [IBGE Cidade] varchar(100) NULL,
 [IBGE UF] varchar(2) NULL,
+[RD ColReg] varchar(100) NULL,
+[C Texto] varchar(255) NULL,
+[null] varchar(100) NULL,
+[Codigo] float NULL,
 [Pesquisa] varchar(100) NULL,
-[Busca Rapida] decimal(18,4) NULL,
+[Busca Rapida] varchar(100) NULL,
 CONSTRAINT [PK_Cadastro Ruas] PRIMARY KEY ([Contador])
 )
 GO
@@ -878,7 +863,9 @@ CREATE TABLE [Comissões] (
 [Tempo Preparo] int NULL,
 [Tempo Combinado] int NULL,
 [Código Cliente] int NULL,
-[Garçom] varchar(100) NULL
+[Garçom] varchar(100) NULL,
+[Código Loja] int NULL,
+[Marcar] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Comissões Local] (
@@ -1109,6 +1096,112 @@ CREATE TABLE [ConfiguracaoImpostoWelsaren] (
 [CodigoLoja] int NULL DEFAULT 0
 )
 GO
+CREATE TABLE [Configurações Balcao] (
+[Bloquear Pedido Pendente] varchar(100) NULL,
+[Digitacao por Codigo no Touch] int NULL DEFAULT 0,
+[Gravar Cancelamentos Histórico F9 Balcão] varchar(255) NULL,
+[Imprimir Bar Balcão] bit NULL DEFAULT 0,
+[Imprimir Conferência de Produtos ao Suspender Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa10 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa2 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa3 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa4 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa5 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa6 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa7 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa8 Balcão] bit NULL DEFAULT 0,
+[Imprimir Copa9 Balcão] bit NULL DEFAULT 0,
+[Imprimir Cozinha Balcão] bit NULL DEFAULT 0,
+[Imprimir Tickets 1 a 1 Balcão] bit NULL DEFAULT 0,
+[Imprimir Todos Produtos no Relançamento] bit NULL DEFAULT 0,
+[MotivoCancelamentoTouchScreen] varchar(255) NULL,
+[Não Usar Observação em Touch] bit NULL DEFAULT 0,
+[Palavra Chave Ticket 1 a 1] decimal(18,4) NULL DEFAULT 0,
+[Pedir Senha Cancelamentos F8 Balcão] bit NULL DEFAULT 0,
+[Pedir Senha Cancelamentos F9 Balcão] bit NULL DEFAULT 0,
+[PedirAtendenteAgente] bit NULL DEFAULT 0,
+[Perguntar Nomes Recebimento Balcão] varchar(100) NULL,
+[Solicitar_CPF_No_Recebimento_Touch] bit NULL DEFAULT 0,
+[Usar Web Service] bit NULL DEFAULT 0,
+[Balcao Imprimir Tickets1a1] decimal(18,4) NULL DEFAULT 0,
+[Balcao Nao Usar Observacoes] varchar(255) NULL,
+[Balcao Pedir Dados Consumidor ECF Recebimento] varchar(100) NULL
+)
+GO
+CREATE TABLE [Configurações Boqueta] (
+[Imprimir Boqueta Balcao] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Bar] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Copa] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Copa 10] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Copa 2] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Copa 3] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Copa 4] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Copa 5] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Copa 6] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Copa 7] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Copa 8] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Copa 9] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Cozinha] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal Bar] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal Copa] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal Copa 10] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal Copa 2] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal Copa 3] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal Copa 4] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal Copa 5] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal Copa 6] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal Copa 7] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal Copa 8] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal Copa 9] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal Cozinha] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Fiscal Nenhum] bit NULL DEFAULT 0,
+[Imprimir Boqueta Balcao Nenhum] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao Bar] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao Copa] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao Copa 10] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao Copa 2] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao Copa 3] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao Copa 4] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao Copa 5] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao Copa 6] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao Copa 7] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao Copa 8] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao Copa 9] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao Cozinha] bit NULL DEFAULT 0,
+[Imprimir Boqueta Cartao Nenhum] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega Bar] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega Copa] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega Copa 10] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega Copa 2] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega Copa 3] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega Copa 4] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega Copa 5] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega Copa 6] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega Copa 7] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega Copa 8] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega Copa 9] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega Cozinha] bit NULL DEFAULT 0,
+[Imprimir Boqueta Entrega Nenhum] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa Bar] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa Copa] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa Copa 10] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa Copa 2] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa Copa 3] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa Copa 4] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa Copa 5] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa Copa 6] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa Copa 7] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa Copa 8] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa Copa 9] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa Cozinha] bit NULL DEFAULT 0,
+[Imprimir Boqueta Mesa Nenhum] bit NULL DEFAULT 0
+)
+GO
 CREATE TABLE [Configurações Cartão] (
 [Cartão Pré Pago] varchar(100) NULL,
 [Bloquear Cartão Após Venda] varchar(100) NULL,
@@ -1241,6 +1334,14 @@ CREATE TABLE [Configurações Controles] (
 [ticket_medio_na_tela] decimal(18,4) NULL DEFAULT 0
 )
 GO
+CREATE TABLE [Configurações Convenio09] (
+[TransmitirDadosReducaoZSefaz] decimal(18,4) NULL DEFAULT 0,
+[ProgramarHorarioVeraoImpressoraFiscal] varchar(20) NULL,
+[AtivaGuilhotinaFechamentoCupom] bit NULL DEFAULT 0,
+[ImprimeCupomAdicionalFechamento] bit NULL DEFAULT 0,
+[Ativar Guilhotinha Fechamento Cupom] bit NULL DEFAULT 0
+)
+GO
 CREATE TABLE [Configurações Entrega] (
 [Ja Converteu Taxa de Entrega em Quantidade] decimal(18,4) NULL DEFAULT 0,
 [Taxa de Entrega por Quantidade] decimal(18,4) NULL DEFAULT 0,
@@ -1336,6 +1437,15 @@ CREATE TABLE [Configurações Fidelidade] (
 [Senha] varchar(100) NULL
 )
 GO
+CREATE TABLE [Configurações Financeiro] (
+[Usar Controle Financeiro] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [Configurações Fiscais] (
+[NumNFe] varchar(100) NULL,
+[MultiplosPISeCOFINSporProduto] decimal(18,4) NULL DEFAULT 0
+)
+GO
 CREATE TABLE [Configurações Geral] (
 [CFOP Substituicao] varchar(100) NULL,
 [CFOP Tributado] varchar(100) NULL,
@@ -1373,6 +1483,91 @@ CREATE TABLE [Configurações MelneLix] (
 [UsuarioProxy] varchar(100) NULL,
 [SenhaProxy] varchar(100) NULL,
 [DominioProxy] varchar(100) NULL
+)
+GO
+CREATE TABLE [Configurações Monitor] (
+[Imprimir Monitor Balcao] bit NULL DEFAULT 0,
+[Imprimir Monitor Balcao Bar] bit NULL DEFAULT 0,
+[Imprimir Monitor Balcao Copa] bit NULL DEFAULT 0,
+[Imprimir Monitor Balcao Copa 10] bit NULL DEFAULT 0,
+[Imprimir Monitor Balcao Copa 2] bit NULL DEFAULT 0,
+[Imprimir Monitor Balcao Copa 3] bit NULL DEFAULT 0,
+[Imprimir Monitor Balcao Copa 4] bit NULL DEFAULT 0,
+[Imprimir Monitor Balcao Copa 5] bit NULL DEFAULT 0,
+[Imprimir Monitor Balcao Copa 6] bit NULL DEFAULT 0,
+[Imprimir Monitor Balcao Copa 7] bit NULL DEFAULT 0,
+[Imprimir Monitor Balcao Copa 8] bit NULL DEFAULT 0,
+[Imprimir Monitor Balcao Copa 9] bit NULL DEFAULT 0,
+[Imprimir Monitor Balcao Cozinha] bit NULL DEFAULT 0,
+[Imprimir Monitor Balcao Nenhum] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao Bar] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao Copa] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao Copa 10] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao Copa 2] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao Copa 3] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao Copa 4] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao Copa 5] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao Copa 6] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao Copa 7] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao Copa 8] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao Copa 9] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao Cozinha] bit NULL DEFAULT 0,
+[Imprimir Monitor Cartao Nenhum] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega Bar] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega Copa] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega Copa 10] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega Copa 2] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega Copa 3] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega Copa 4] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega Copa 5] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega Copa 6] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega Copa 7] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega Copa 8] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega Copa 9] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega Cozinha] bit NULL DEFAULT 0,
+[Imprimir Monitor Entrega Nenhum] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa Bar] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa Copa] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa Copa 10] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa Copa 2] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa Copa 3] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa Copa 4] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa Copa 5] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa Copa 6] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa Copa 7] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa Copa 8] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa Copa 9] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa Cozinha] bit NULL DEFAULT 0,
+[Imprimir Monitor Mesa Nenhum] bit NULL DEFAULT 0,
+[Bar] decimal(18,4) NULL DEFAULT 0,
+[Cozinha] decimal(18,4) NULL DEFAULT 0,
+[Nenhum] decimal(18,4) NULL DEFAULT 0,
+[Copa] decimal(18,4) NULL DEFAULT 0,
+[Copa2] decimal(18,4) NULL DEFAULT 0,
+[Copa3] decimal(18,4) NULL DEFAULT 0,
+[Copa4] decimal(18,4) NULL DEFAULT 0,
+[Copa5] decimal(18,4) NULL DEFAULT 0,
+[Copa6] decimal(18,4) NULL DEFAULT 0,
+[Copa7] decimal(18,4) NULL DEFAULT 0,
+[Copa8] decimal(18,4) NULL DEFAULT 0,
+[Copa9] decimal(18,4) NULL DEFAULT 0,
+[Copa10] decimal(18,4) NULL DEFAULT 0,
+[Bar S] decimal(18,4) NULL DEFAULT 0,
+[Cozinha S] decimal(18,4) NULL DEFAULT 0,
+[Nenhum S] decimal(18,4) NULL DEFAULT 0,
+[Copa S] decimal(18,4) NULL DEFAULT 0,
+[Copa2 S] decimal(18,4) NULL DEFAULT 0,
+[Copa3 S] decimal(18,4) NULL DEFAULT 0,
+[Copa4 S] decimal(18,4) NULL DEFAULT 0,
+[Copa5 S] decimal(18,4) NULL DEFAULT 0,
+[Copa6 S] decimal(18,4) NULL DEFAULT 0,
+[Copa7 S] decimal(18,4) NULL DEFAULT 0,
+[Copa8 S] decimal(18,4) NULL DEFAULT 0,
+[Copa9 S] decimal(18,4) NULL DEFAULT 0,
+[Copa10 S] decimal(18,4) NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Configurações Periféricos] (
@@ -1757,7 +1952,9 @@ CREATE TABLE [Contas Canceladas] (
 [Loja Cliente] varchar(100) NULL,
 [Data Caixa] datetime NULL,
 [Data/Hora Cancelamento] datetime NULL,
-[Loja] int NULL
+[Loja] int NULL,
+[Código Loja] int NULL,
+[Marcar] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Contas Canceladas Local] (
@@ -1906,7 +2103,17 @@ CREATE TABLE [CST] (
 [Nome CST] varchar(100) NULL,
 [CSOSN_Entrada] bit NULL DEFAULT 0,
 [Data Atualização] datetime NULL,
-[Operador] varchar(100) NULL
+[Operador] varchar(100) NULL,
+[CalculoAutomatico] varchar(100) NULL,
+[Codigo] int NULL,
+[ComporBaseCalculoNota] decimal(18,4) NULL,
+[DigitoCST] varchar(100) NULL,
+[Grupo] varchar(100) NULL,
+[ObrigatoriedadeAliquota] bit NULL DEFAULT 0,
+[ObrigatoriedadeBaseCalculo] bit NULL DEFAULT 0,
+[ObrigatoriedadeReducaoBaseCalculo] bit NULL DEFAULT 0,
+[OrdemTagXML] int NULL,
+[Origem] varchar(100) NULL
 )
 GO
 CREATE TABLE [CST COFINS] (
@@ -1951,7 +2158,9 @@ CREATE TABLE [Descontos] (
 [Descontos Local] decimal(18,4) NULL,
 [D] varchar(100) NULL,
 [Código Validador] int NULL,
-[Cortesia] bit NULL DEFAULT 0
+[Cortesia] bit NULL DEFAULT 0,
+[Código Loja] int NULL,
+[Marcar] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Descontos Local] (
@@ -2725,6 +2934,8 @@ CREATE TABLE [Fechamento de Caixa] (
 [Vendas] decimal(18,4) NULL,
 [descontoSocioTorcedor] decimal(18,4) NULL,
 [valor desconto] decimal(18,4) NULL,
+[Código Loja] int NULL,
+[Marcar] bit NULL DEFAULT 0,
 [Período] varchar(100) NULL,
 [Nº Pessoas] int NULL,
 [Sem Serviço] decimal(18,4) NULL,
@@ -2757,7 +2968,11 @@ CREATE TABLE [Fluxo de Caixa] (
 [receber] varchar(100) NULL,
 [Data] datetime NULL,
 [pagar] varchar(100) NULL,
-[Saldo] decimal(18,4) NULL
+[Saldo] decimal(18,4) NULL,
+[Código Loja] int NULL,
+[Data Vencimento] datetime NULL,
+[Marcar] bit NULL DEFAULT 0,
+[Valor] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Folha_Inventario] (
@@ -2983,7 +3198,9 @@ GO
 CREATE TABLE [Giro de Mesas] (
 [Mesa] int NULL,
 [Faturamento] varchar(100) NULL,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Código Loja] int NULL,
+[Marcar] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Grupo Subgrupo] (
@@ -3035,26 +3252,22 @@ CREATE TABLE [ImpressorasCodigos] (
 )
 GO
 CREATE TABLE [Imprime Monitor] (
-[codigo] float NULL,
-[produto] varchar(100) NULL,
-[observação] varchar(255) NULL,
-[deleta] bit NULL DEFAULT 0,
-[contador] int IDENTITY(1,1) NOT NULL,
-[m Esa] decimal(18,4) NULL,
-[terminal] int NULL,
-[View Setor BAR] varchar(100) NULL,
-[View Setor COPA] varchar(100) NULL,
-[View Setor COZINHA] varchar(100) NULL,
-[View Setor NENHUM] varchar(100) NULL,
-[loja] int NULL,
-[Imp Obs] bit NULL DEFAULT 0,
-[Imp Agrup] bit NULL DEFAULT 0,
 [Contador Inteiros] int NULL,
 [Código Produto] float NULL,
 [GuidVenda] varchar(50) NULL,
 [Local Impressão] varchar(100) NULL,
 [Nome Produto] varchar(100) NULL,
+[Observação] varchar(255) NULL,
 [Quantidade] decimal(18,4) NULL,
+[codigo] float NULL,
+[deleta] bit NULL DEFAULT 0,
+[contador] int IDENTITY(1,1) NOT NULL,
+[m Esa] decimal(18,4) NULL,
+[terminal] int NULL,
+[View Setor BAR] varchar(100) NULL,
+[loja] int NULL,
+[Imp Obs] bit NULL DEFAULT 0,
+[Imp Agrup] bit NULL DEFAULT 0,
 [item Codigo] int NULL,
 [item Produto] varchar(100) NULL,
 [item Quantidade] decimal(18,4) NULL,
@@ -3071,7 +3284,6 @@ CREATE TABLE [Imprime Monitor] (
 [item Count] decimal(18,4) NULL,
 [Frm Venda] varchar(100) NULL,
 [item Cancelado] bit NULL DEFAULT 0,
-[guid Venda Gravar] varchar(50) NULL,
 CONSTRAINT [PK_Imprime Monitor] PRIMARY KEY ([contador])
 )
 GO
@@ -3111,7 +3323,9 @@ CREATE TABLE [Inventario] (
 [Preço Compra] decimal(18,4) NULL,
 [Quantidade Contada] decimal(18,4) NULL,
 [Quantidade Estoque] decimal(18,4) NULL,
-[Quantidade Atual] decimal(18,4) NULL
+[Quantidade Atual] decimal(18,4) NULL,
+[Código Loja] int NULL,
+[Marcar] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Inventario Local] (
@@ -3629,15 +3843,13 @@ CREATE TABLE [Motivos Cancelamento] (
 )
 GO
 CREATE TABLE [Motivos Pontos Franquia] (
-[Config Usuario Nome] varchar(100) NULL,
-[Nome Motivo] varchar(255) NULL,
-[Qtde Pontos] decimal(18,4) NULL,
-[Codigo Motivo] int NULL,
-[Codigo] float NULL,
-[Maximo] bit NULL DEFAULT 0,
 [Código Motivo] int NULL,
+[Nome Motivo] varchar(255) NULL,
 [Operador] varchar(100) NULL,
 [Quantidade Ponto] decimal(18,4) NULL,
+[Qtde Pontos] decimal(18,4) NULL,
+[Codigo] float NULL,
+[Maximo] bit NULL DEFAULT 0,
 [Pesquisa] varchar(100) NULL,
 [Busca Rapida] decimal(18,4) NULL
 )
@@ -3769,6 +3981,10 @@ CREATE TABLE [Movimentação] (
 [Unidade] varchar(100) NULL,
 [Adicional Minimo] decimal(18,4) NULL,
 [Subgrupo] varchar(100) NULL,
+[Código Loja] int NULL,
+[Grupo] varchar(100) NULL,
+[Marcado] bit NULL DEFAULT 0,
+[Marcar] bit NULL DEFAULT 0,
 [Período] varchar(100) NULL,
 [Observação Entrega] varchar(255) NULL,
 [Forma Pagamento] varchar(100) NULL,
@@ -4096,14 +4312,10 @@ CREATE TABLE [Operadoras] (
 )
 GO
 CREATE TABLE [ORCAMENTO] (
-[Orcamento Atual] varchar(100) NULL,
-[codigo Loja] int NULL,
 [DESCONTO] decimal(18,4) NULL,
 [SUBTOTAL] decimal(18,4) NULL,
 [TOTAL] decimal(18,4) NULL,
 [VALOR_ENTREGA] decimal(18,4) NULL,
-[id Orcamento] int NULL,
-[LOJA] int NULL,
 [CANCELADO] bit NULL DEFAULT 0,
 [Código Cliente] int NULL,
 [Código Loja] int NULL,
@@ -4128,12 +4340,10 @@ CREATE TABLE [ORCAMENTO] (
 [PRECO] decimal(18,4) NULL,
 [QUANTIDADE] decimal(18,4) NULL,
 [SEQ_ITEM_ORCAMENTO] int NULL,
+[Orcamento Atual] decimal(18,4) NULL,
 [lst Produto] decimal(18,4) NULL,
-[Codigo Produto] float NULL,
 [Item Atual] decimal(18,4) NULL,
-[Valor Desconto] decimal(18,4) NULL,
-[Config Usuario Nome] varchar(100) NULL,
-[Desconto Socio Torcedor] decimal(18,4) NULL
+[Valor Desconto] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [PAFECF_BLOCOVII] (
@@ -4311,6 +4521,7 @@ CREATE TABLE [pedido] (
 [Código Pagamento] int NULL,
 [Tipo Pagamento] bit NULL DEFAULT 0,
 [Quantidade Estoque] decimal(18,4) NULL,
+[Marcar] bit NULL DEFAULT 0,
 [CodigoIntegracao] int NULL,
 [CodigoExterno] int NULL,
 [ValorTotal] decimal(18,4) NULL,
@@ -4704,6 +4915,8 @@ CREATE TABLE [Produto] (
 [Nº Cupom Entrega] int NULL,
 [Situação] varchar(100) NULL,
 [descontoSocioTorcedor] decimal(18,4) NULL,
+[GuidVenda] varchar(50) NULL,
+[Tipo] int NULL,
 [Código Loja] int NULL,
 [Código Desconto] decimal(18,4) NULL,
 [Código Observação] int NULL,
@@ -4834,9 +5047,9 @@ CREATE TABLE [Produto] (
 [Quantidade Minima Adicionais] decimal(18,4) NULL,
 [TIPO_ITEM] varchar(100) NULL,
 [UtilizaCodigoBarras] bit NULL DEFAULT 0,
+[Marcar] bit NULL DEFAULT 0,
 [DESCONTO] decimal(18,4) NULL,
 [SEQITEM] int NULL,
-[Marcar] bit NULL DEFAULT 0,
 [DT_RETORNO] datetime NULL,
 [ID_IDENTIFICACAO] int NULL,
 [ID_LOJA] int NULL,
@@ -5092,8 +5305,8 @@ CREATE TABLE [Recebimentos] (
 [Valor Líquido] decimal(18,4) NULL,
 [Taxa] decimal(18,4) NULL,
 [Compensado] bit NULL DEFAULT 0,
-[Cartão] decimal(18,4) NULL,
-[Ticket] decimal(18,4) NULL,
+[Cartão] bit NULL DEFAULT 0,
+[Ticket] bit NULL DEFAULT 0,
 [Data/Hora Abertura] datetime NULL,
 [Período] varchar(100) NULL,
 [Lote] varchar(100) NULL,
@@ -5123,7 +5336,11 @@ CREATE TABLE [Recebimentos] (
 [descontoSocioTorcedor] decimal(18,4) NULL,
 [Nome Produto] varchar(100) NULL,
 [Consumação] varchar(100) NULL,
-[Mesa Agrupada] varchar(100) NULL
+[Mesa Agrupada] varchar(100) NULL,
+[Conta Depósito] varchar(100) NULL,
+[Nome Conta] varchar(100) NULL,
+[Plano Contas 1] varchar(100) NULL,
+[Plano Contas 2] varchar(100) NULL
 )
 GO
 CREATE TABLE [Regiao] (
@@ -5158,7 +5375,9 @@ CREATE TABLE [RetornosSAT] (
 )
 GO
 CREATE TABLE [Sangrias Local] (
-[Tipo Pagamento] int NULL
+[Tipo Pagamento] int NULL,
+[Código Loja] int NULL,
+[Marcar] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [SatEntregaAux] (
@@ -5170,13 +5389,12 @@ CREATE TABLE [SatEntregaAux] (
 )
 GO
 CREATE TABLE [Setores] (
-[Codigo] varchar(100) NULL,
 [Código Setor] int NULL,
 [Data Atualização] datetime NULL,
 [Operador] varchar(100) NULL,
 [Setor] varchar(100) NULL,
+[Codigo] int NULL,
 [Nome] varchar(100) NULL,
-[Config Usuario Nome] varchar(100) NULL,
 [Pesquisa] varchar(100) NULL,
 [Busca Rapida] varchar(100) NULL
 )
@@ -5243,7 +5461,6 @@ CREATE TABLE [StatusMesa] (
 )
 GO
 CREATE TABLE [Subgrupos Desconto] (
-[Codigo Desconto] decimal(18,4) NULL,
 [Subgrupo] varchar(100) NULL,
 [Código Produto] float NULL,
 [DESCONTO] decimal(18,4) NULL,
@@ -5261,8 +5478,6 @@ CREATE TABLE [TabelaCNIEE] (
 )
 GO
 CREATE TABLE [Table Live] (
-[Function] varchar(100) NULL,
-[Valida Cupom] varchar(100) NULL,
 [Cancelado] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL,
 [Nome Computador] varchar(100) NULL,
@@ -5270,6 +5485,8 @@ CREATE TABLE [Table Live] (
 [Nº Cupom] int NULL,
 [Nº Loja] int NULL,
 [Reenvio] varchar(100) NULL,
+[Function] varchar(100) NULL,
+[Valida Cupom] varchar(100) NULL,
 [Numero Cupom] int NULL,
 [Day Caixa] datetime NULL,
 [Numero Caixa] int NULL,
@@ -5305,13 +5522,12 @@ CREATE TABLE [TempInfo] (
 )
 GO
 CREATE TABLE [Terminal IP] (
-[Codigo] varchar(100) NULL,
 [Data Atualização] datetime NULL,
 [IP] varchar(100) NULL,
 [Operador] varchar(100) NULL,
 [Terminal] int NULL,
-[Nome] varchar(100) NULL,
-[Config Usuario Nome] varchar(100) NULL
+[Codigo] int NULL,
+[Nome] varchar(100) NULL
 )
 GO
 CREATE TABLE [terminal server] (
@@ -5474,7 +5690,9 @@ CREATE TABLE [Transferencia Estoques] (
 [Código] int NULL,
 [Produto] varchar(100) NULL,
 [Estoque] decimal(18,4) NULL,
-[E] varchar(100) NULL
+[E] varchar(100) NULL,
+[Código Loja] int NULL,
+[Marcar] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Transferencia Mesa] (
@@ -5816,9 +6034,9 @@ INSERT INTO [Adicional] ([Código Produto], [Codigo Especial], [Loja], [Operador
 GO
 CREATE PROCEDURE [Adicional_Select]
 @Codigo_Composto int = NULL,
-@Config_Loja int = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [Adicional] WHERE (@Codigo_Composto IS NULL OR [Codigo Composto] = @Codigo_Composto)
+SELECT * FROM [Adicional] WHERE (@Codigo_Composto IS NULL OR [Codigo Composto] = @Codigo_Composto) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Area_Loja_Carrega_Grade]
 AS
@@ -5945,7 +6163,7 @@ AS
 SELECT * FROM [Balcao Pendente]
 GO
 CREATE PROCEDURE [Balcao_Pendente_Filtra_Grade]
-@Tipo_Busca varchar(255) = NULL,
+@Tipo_Busca int = NULL,
 @Busca_Input varchar(255) = NULL,
 @TipoBusca bit = NULL
 AS
@@ -5963,7 +6181,7 @@ CREATE PROCEDURE [Cadastro_Portaria_Gerar_Cartao]
 @Nascimento datetime = NULL,
 @Homem bit = NULL,
 @Limite decimal(18,4) = NULL,
-@Cliente varchar(255) = NULL,
+@Código_Cliente int = NULL,
 @VIP bit = NULL,
 @Consumacao bit = NULL,
 @Cons_Homem decimal(18,4) = NULL,
@@ -5974,13 +6192,13 @@ CREATE PROCEDURE [Cadastro_Portaria_Gerar_Cartao]
 @DDD varchar(255) = NULL,
 @p16 datetime = NULL,
 @Operador varchar(255) = NULL,
-@Terminal_Numero varchar(255) = NULL,
+@Terminal_Numero int = NULL,
 @Consumacao1 decimal(18,4) = NULL,
 @Lj_Cliente decimal(18,4) = NULL,
 @Pre_Pago bit = NULL,
 @Maior18 bit = NULL
 AS
-SELECT * FROM [Cadastro Portaria]
+SELECT * FROM [Cadastro Portaria] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente)
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Inserir_Cliente]
 @Nome varchar(255) = NULL,
@@ -6003,13 +6221,34 @@ GO
 CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Cliente]
 @Campo_BD varchar(255) = NULL,
 @Texto_Busca varchar(255) = NULL,
-@item_Busca_Loja int = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [Cadastro Portaria]
+SELECT * FROM [Cadastro Portaria] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Infos_Cartao]
 AS
 SELECT * FROM [Cadastro Portaria]
+GO
+CREATE PROCEDURE [Cadastro_Portaria_Update_Cartao_Gerado]
+@Cartao decimal(18,4) = NULL,
+@RG varchar(255) = NULL,
+@Nome varchar(255) = NULL,
+@Nascimento datetime = NULL,
+@Homem bit = NULL,
+@Código_Cliente int = NULL,
+@VIP bit = NULL,
+@Ativado bit = NULL,
+@DDD varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@p11 bit = NULL,
+@p12 datetime = NULL,
+@Operador varchar(255) = NULL,
+@Terminal_Numero int = NULL,
+@Consumacao1 decimal(18,4) = NULL,
+@Lj_Cliente decimal(18,4) = NULL,
+@Maior18 bit = NULL
+AS
+UPDATE [Cadastro Portaria] SET [Cartao] = @Cartao, [RG] = @RG, [Nome] = @Nome, [Nascimento] = @Nascimento, [Homem] = @Homem, [VIP] = @VIP, [Ativado] = @Ativado, [DDD] = @DDD, [Telefone] = @Telefone, [Operador] = @Operador, [Terminal Numero] = @Terminal_Numero, [Consumacao1] = @Consumacao1, [Lj Cliente] = @Lj_Cliente, [Maior18] = @Maior18 WHERE [Código Cliente] = @Código_Cliente
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Update_Cliente]
 @Nome varchar(255) = NULL,
@@ -6046,13 +6285,13 @@ DELETE FROM [Cadastro Ruas]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Filtra_Grade_Numero]
 @Pesquisa varchar(255) = NULL,
-@Busca_Rapida decimal(18,4) = NULL
+@Busca_Rapida varchar(255) = NULL
 AS
 SELECT * FROM [Cadastro Ruas]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
-@Busca_Rapida decimal(18,4) = NULL
+@Busca_Rapida varchar(255) = NULL
 AS
 SELECT * FROM [Cadastro Ruas]
 GO
@@ -6065,13 +6304,13 @@ CREATE PROCEDURE [Cadastro_Ruas_Inserir_Registro]
 @C_Texto5 varchar(255) = NULL,
 @RD_ColReg2 varchar(255) = NULL,
 @C_Texto6 varchar(255) = NULL,
-@Config_Usuario_Nome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @p10 bit = NULL,
 @p11 bit = NULL,
 @null varchar(255) = NULL,
 @null2 varchar(255) = NULL
 AS
-INSERT INTO [Cadastro Ruas] ([RD ColReg], [C Texto], [Config Usuario Nome], [null]) VALUES (@RD_ColReg, @C_Texto, @Config_Usuario_Nome, @null)
+INSERT INTO [Cadastro Ruas] ([RD ColReg], [C Texto], [Operador], [null]) VALUES (@RD_ColReg, @C_Texto, @Operador, @null)
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Seleciona_Registro]
 @Codigo float = NULL
@@ -6870,6 +7109,115 @@ CREATE PROCEDURE [CONFIG_PEDIDO_VENDA_Select]
 AS
 SELECT * FROM [CONFIG_PEDIDO_VENDA]
 GO
+CREATE PROCEDURE [Configuraca_Financeiro_Update]
+@Usar_Controle_Financeiro bit = NULL
+AS
+UPDATE [Configurações Financeiro] SET [Usar Controle Financeiro] = @Usar_Controle_Financeiro
+GO
+CREATE PROCEDURE [Configuracao_Balcao_Update]
+@Imprimir_Bar_Balcão bit = NULL,
+@Imprimir_Copa_Balcão bit = NULL,
+@Imprimir_Copa2_Balcão bit = NULL,
+@Imprimir_Copa3_Balcão bit = NULL,
+@Imprimir_Cozinha_Balcão bit = NULL,
+@Gravar_Cancelamentos_Histórico_F9_Balcão varchar(255) = NULL,
+@Pedir_Senha_Cancelamentos_F8_Balcão bit = NULL,
+@Balcao_Pedir_Senha_Cancelamentos_Menos varchar(255) = NULL,
+@Perguntar_Nomes_Recebimento_Balcão varchar(255) = NULL,
+@Balcao_Imprimir_Tickets1a1 decimal(18,4) = NULL,
+@Balcao_Nao_Usar_Observacoes varchar(255) = NULL,
+@Imprimir_Todos_Produtos_no_Relançamento bit = NULL,
+@Imprimir_Conferência_de_Produtos_ao_Suspender_Balcão bit = NULL,
+@Palavra_Chave_Ticket_1_a_1 decimal(18,4) = NULL,
+@Bloquear_Pedido_Pendente varchar(255) = NULL,
+@Digitacao_por_Codigo_no_Touch int = NULL,
+@Imprimir_Copa4_Balcão bit = NULL,
+@Imprimir_Copa5_Balcão bit = NULL,
+@Imprimir_Copa6_Balcão bit = NULL,
+@Imprimir_Copa7_Balcão bit = NULL,
+@Imprimir_Copa8_Balcão bit = NULL,
+@Imprimir_Copa9_Balcão bit = NULL,
+@Imprimir_Copa10_Balcão bit = NULL,
+@MotivoCancelamentoTouchScreen varchar(255) = NULL,
+@PedirAtendenteAgente bit = NULL,
+@Balcao_Pedir_Dados_Consumidor_ECF_Recebimento varchar(255) = NULL
+AS
+UPDATE [Configurações Balcao] SET [Imprimir Bar Balcão] = @Imprimir_Bar_Balcão, [Imprimir Copa Balcão] = @Imprimir_Copa_Balcão, [Imprimir Copa2 Balcão] = @Imprimir_Copa2_Balcão, [Imprimir Copa3 Balcão] = @Imprimir_Copa3_Balcão, [Imprimir Cozinha Balcão] = @Imprimir_Cozinha_Balcão, [Gravar Cancelamentos Histórico F9 Balcão] = @Gravar_Cancelamentos_Histórico_F9_Balcão, [Pedir Senha Cancelamentos F8 Balcão] = @Pedir_Senha_Cancelamentos_F8_Balcão, [Perguntar Nomes Recebimento Balcão] = @Perguntar_Nomes_Recebimento_Balcão, [Balcao Imprimir Tickets1a1] = @Balcao_Imprimir_Tickets1a1, [Balcao Nao Usar Observacoes] = @Balcao_Nao_Usar_Observacoes, [Imprimir Todos Produtos no Relançamento] = @Imprimir_Todos_Produtos_no_Relançamento, [Imprimir Conferência de Produtos ao Suspender Balcão] = @Imprimir_Conferência_de_Produtos_ao_Suspender_Balcão, [Palavra Chave Ticket 1 a 1] = @Palavra_Chave_Ticket_1_a_1, [Bloquear Pedido Pendente] = @Bloquear_Pedido_Pendente, [Digitacao por Codigo no Touch] = @Digitacao_por_Codigo_no_Touch, [Imprimir Copa4 Balcão] = @Imprimir_Copa4_Balcão, [Imprimir Copa5 Balcão] = @Imprimir_Copa5_Balcão, [Imprimir Copa6 Balcão] = @Imprimir_Copa6_Balcão, [Imprimir Copa7 Balcão] = @Imprimir_Copa7_Balcão, [Imprimir Copa8 Balcão] = @Imprimir_Copa8_Balcão, [Imprimir Copa9 Balcão] = @Imprimir_Copa9_Balcão, [Imprimir Copa10 Balcão] = @Imprimir_Copa10_Balcão, [MotivoCancelamentoTouchScreen] = @MotivoCancelamentoTouchScreen, [PedirAtendenteAgente] = @PedirAtendenteAgente, [Balcao Pedir Dados Consumidor ECF Recebimento] = @Balcao_Pedir_Dados_Consumidor_ECF_Recebimento
+GO
+CREATE PROCEDURE [Configuracao_Boqueta_Update]
+@Imprimir_Boqueta_Mesa bit = NULL,
+@Imprimir_Boqueta_Mesa_Bar bit = NULL,
+@Imprimir_Boqueta_Mesa_Copa bit = NULL,
+@Boqueta_Imprimir_Mesa_Copa2 varchar(255) = NULL,
+@Boqueta_Imprimir_Mesa_Copa3 varchar(255) = NULL,
+@Imprimir_Boqueta_Mesa_Cozinha bit = NULL,
+@Imprimir_Boqueta_Mesa_Nenhum bit = NULL,
+@Imprimir_Boqueta_Cartao bit = NULL,
+@Imprimir_Boqueta_Cartao_Bar bit = NULL,
+@Imprimir_Boqueta_Cartao_Copa bit = NULL,
+@Boqueta_Imprimir_Cartao_Copa2 varchar(255) = NULL,
+@Boqueta_Imprimir_Cartao_Copa3 varchar(255) = NULL,
+@Imprimir_Boqueta_Cartao_Cozinha bit = NULL,
+@Imprimir_Boqueta_Cartao_Nenhum bit = NULL,
+@Imprimir_Boqueta_Balcao bit = NULL,
+@Imprimir_Boqueta_Balcao_Bar bit = NULL,
+@Imprimir_Boqueta_Balcao_Copa bit = NULL,
+@Boqueta_Imprimir_Balcao_Copa2 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Copa3 varchar(255) = NULL,
+@Imprimir_Boqueta_Balcao_Cozinha bit = NULL,
+@Imprimir_Boqueta_Balcao_Nenhum bit = NULL,
+@Imprimir_Boqueta_Entrega bit = NULL,
+@Imprimir_Boqueta_Entrega_Bar bit = NULL,
+@Imprimir_Boqueta_Entrega_Copa bit = NULL,
+@Boqueta_Imprimir_Entrega_Copa2 varchar(255) = NULL,
+@Boqueta_Imprimir_Entrega_Copa3 varchar(255) = NULL,
+@Imprimir_Boqueta_Entrega_Cozinha bit = NULL,
+@Imprimir_Boqueta_Entrega_Nenhum bit = NULL,
+@Imprimir_Boqueta_Balcao_Fiscal bit = NULL,
+@Imprimir_Boqueta_Balcao_Fiscal_Bar bit = NULL,
+@Imprimir_Boqueta_Balcao_Fiscal_Copa bit = NULL,
+@Boqueta_Imprimir_Balcao_Fiscal_Copa2 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Fiscal_Copa3 varchar(255) = NULL,
+@Imprimir_Boqueta_Balcao_Fiscal_Cozinha bit = NULL,
+@Imprimir_Boqueta_Balcao_Fiscal_Nenhum bit = NULL,
+@Boqueta_Imprimir_Mesa_Copa4 varchar(255) = NULL,
+@Boqueta_Imprimir_Mesa_Copa5 varchar(255) = NULL,
+@Boqueta_Imprimir_Mesa_Copa6 varchar(255) = NULL,
+@Boqueta_Imprimir_Mesa_Copa7 varchar(255) = NULL,
+@Boqueta_Imprimir_Mesa_Copa8 varchar(255) = NULL,
+@Boqueta_Imprimir_Mesa_Copa9 varchar(255) = NULL,
+@Boqueta_Imprimir_Mesa_Copa10 varchar(255) = NULL,
+@Boqueta_Imprimir_Cartao_Copa4 varchar(255) = NULL,
+@Boqueta_Imprimir_Cartao_Copa5 varchar(255) = NULL,
+@Boqueta_Imprimir_Cartao_Copa6 varchar(255) = NULL,
+@Boqueta_Imprimir_Cartao_Copa7 varchar(255) = NULL,
+@Boqueta_Imprimir_Cartao_Copa8 varchar(255) = NULL,
+@Boqueta_Imprimir_Cartao_Copa9 varchar(255) = NULL,
+@Boqueta_Imprimir_Cartao_Copa10 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Copa4 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Copa5 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Copa6 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Copa7 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Copa8 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Copa9 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Copa10 varchar(255) = NULL,
+@Boqueta_Imprimir_Entrega_Copa4 varchar(255) = NULL,
+@Boqueta_Imprimir_Entrega_Copa5 varchar(255) = NULL,
+@Boqueta_Imprimir_Entrega_Copa6 varchar(255) = NULL,
+@Boqueta_Imprimir_Entrega_Copa7 varchar(255) = NULL,
+@Boqueta_Imprimir_Entrega_Copa8 varchar(255) = NULL,
+@Boqueta_Imprimir_Entrega_Copa9 varchar(255) = NULL,
+@Boqueta_Imprimir_Entrega_Copa10 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Fiscal_Copa4 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Fiscal_Copa5 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Fiscal_Copa6 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Fiscal_Copa7 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Fiscal_Copa8 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Fiscal_Copa9 varchar(255) = NULL,
+@Boqueta_Imprimir_Balcao_Fiscal_Copa10 varchar(255) = NULL
+AS
+UPDATE [Configurações Boqueta] SET [Imprimir Boqueta Mesa] = @Imprimir_Boqueta_Mesa, [Imprimir Boqueta Mesa Bar] = @Imprimir_Boqueta_Mesa_Bar, [Imprimir Boqueta Mesa Copa] = @Imprimir_Boqueta_Mesa_Copa, [Imprimir Boqueta Mesa Cozinha] = @Imprimir_Boqueta_Mesa_Cozinha, [Imprimir Boqueta Mesa Nenhum] = @Imprimir_Boqueta_Mesa_Nenhum, [Imprimir Boqueta Cartao] = @Imprimir_Boqueta_Cartao, [Imprimir Boqueta Cartao Bar] = @Imprimir_Boqueta_Cartao_Bar, [Imprimir Boqueta Cartao Copa] = @Imprimir_Boqueta_Cartao_Copa, [Imprimir Boqueta Cartao Cozinha] = @Imprimir_Boqueta_Cartao_Cozinha, [Imprimir Boqueta Cartao Nenhum] = @Imprimir_Boqueta_Cartao_Nenhum, [Imprimir Boqueta Balcao] = @Imprimir_Boqueta_Balcao, [Imprimir Boqueta Balcao Bar] = @Imprimir_Boqueta_Balcao_Bar, [Imprimir Boqueta Balcao Copa] = @Imprimir_Boqueta_Balcao_Copa, [Imprimir Boqueta Balcao Cozinha] = @Imprimir_Boqueta_Balcao_Cozinha, [Imprimir Boqueta Balcao Nenhum] = @Imprimir_Boqueta_Balcao_Nenhum, [Imprimir Boqueta Entrega] = @Imprimir_Boqueta_Entrega, [Imprimir Boqueta Entrega Bar] = @Imprimir_Boqueta_Entrega_Bar, [Imprimir Boqueta Entrega Copa] = @Imprimir_Boqueta_Entrega_Copa, [Imprimir Boqueta Entrega Cozinha] = @Imprimir_Boqueta_Entrega_Cozinha, [Imprimir Boqueta Entrega Nenhum] = @Imprimir_Boqueta_Entrega_Nenhum, [Imprimir Boqueta Balcao Fiscal] = @Imprimir_Boqueta_Balcao_Fiscal, [Imprimir Boqueta Balcao Fiscal Bar] = @Imprimir_Boqueta_Balcao_Fiscal_Bar, [Imprimir Boqueta Balcao Fiscal Copa] = @Imprimir_Boqueta_Balcao_Fiscal_Copa, [Imprimir Boqueta Balcao Fiscal Cozinha] = @Imprimir_Boqueta_Balcao_Fiscal_Cozinha, [Imprimir Boqueta Balcao Fiscal Nenhum] = @Imprimir_Boqueta_Balcao_Fiscal_Nenhum
+GO
 CREATE PROCEDURE [Configuracao_Caixa_Update]
 @p1 varchar(255) = NULL,
 @Manter_Vendas_Local varchar(255) = NULL,
@@ -7119,6 +7467,92 @@ CREATE PROCEDURE [Configuracao_Geral_Update]
 AS
 UPDATE [Configurações Geral] SET [Bairro] = @Bairro, [DDD] = @DDD, [País] = @País, [Pedir Dados Consumidor ECF] = @Pedir_Dados_Consumidor_ECF, [Email] = @Email, [ConcessaoDF] = @ConcessaoDF, [EnderecoCliFinalNaNfeRetornoConsignacao] = @EnderecoCliFinalNaNfeRetornoConsignacao, [EnderecoCliFinalNaNfeRetornoComodato] = @EnderecoCliFinalNaNfeRetornoComodato WHERE [Nº Loja] = @Nº_Loja
 GO
+CREATE PROCEDURE [Configuracao_Monitor_Update]
+@Imprimir_Monitor_Mesa bit = NULL,
+@Imprimir_Monitor_Mesa_Bar bit = NULL,
+@Imprimir_Monitor_Mesa_Copa bit = NULL,
+@Monitor_Imprimir_Mesa_Copa2 varchar(255) = NULL,
+@Monitor_Imprimir_Mesa_Copa3 varchar(255) = NULL,
+@Imprimir_Monitor_Mesa_Cozinha bit = NULL,
+@Imprimir_Monitor_Mesa_Nenhum bit = NULL,
+@Imprimir_Monitor_Cartao bit = NULL,
+@Imprimir_Monitor_Cartao_Bar bit = NULL,
+@Imprimir_Monitor_Cartao_Copa bit = NULL,
+@Monitor_Imprimir_Cartao_Copa2 varchar(255) = NULL,
+@Monitor_Imprimir_Cartao_Copa3 varchar(255) = NULL,
+@Imprimir_Monitor_Cartao_Cozinha bit = NULL,
+@Imprimir_Monitor_Cartao_Nenhum bit = NULL,
+@Imprimir_Monitor_Balcao bit = NULL,
+@Imprimir_Monitor_Balcao_Bar bit = NULL,
+@Imprimir_Monitor_Balcao_Copa bit = NULL,
+@Monitor_Imprimir_Balcao_Copa2 varchar(255) = NULL,
+@Monitor_Imprimir_Balcao_Copa3 varchar(255) = NULL,
+@Imprimir_Monitor_Balcao_Cozinha bit = NULL,
+@Imprimir_Monitor_Balcao_Nenhum bit = NULL,
+@Imprimir_Monitor_Entrega bit = NULL,
+@Imprimir_Monitor_Entrega_Bar bit = NULL,
+@Imprimir_Monitor_Entrega_Copa bit = NULL,
+@Monitor_Imprimir_Entrega_Copa2 varchar(255) = NULL,
+@Monitor_Imprimir_Entrega_Copa3 varchar(255) = NULL,
+@Imprimir_Monitor_Entrega_Cozinha bit = NULL,
+@Imprimir_Monitor_Entrega_Nenhum bit = NULL,
+@Monitor_Imprimir_Mesa_Copa4 varchar(255) = NULL,
+@Monitor_Imprimir_Mesa_Copa5 varchar(255) = NULL,
+@Monitor_Imprimir_Mesa_Copa6 varchar(255) = NULL,
+@Monitor_Imprimir_Mesa_Copa7 varchar(255) = NULL,
+@Monitor_Imprimir_Mesa_Copa8 varchar(255) = NULL,
+@Monitor_Imprimir_Mesa_Copa9 varchar(255) = NULL,
+@Monitor_Imprimir_Mesa_Copa10 varchar(255) = NULL,
+@Monitor_Imprimir_Cartao_Copa4 varchar(255) = NULL,
+@Monitor_Imprimir_Cartao_Copa5 varchar(255) = NULL,
+@Monitor_Imprimir_Cartao_Copa6 varchar(255) = NULL,
+@Monitor_Imprimir_Cartao_Copa7 varchar(255) = NULL,
+@Monitor_Imprimir_Cartao_Copa8 varchar(255) = NULL,
+@Monitor_Imprimir_Cartao_Copa9 varchar(255) = NULL,
+@Monitor_Imprimir_Cartao_Copa10 varchar(255) = NULL,
+@Monitor_Imprimir_Balcao_Copa4 varchar(255) = NULL,
+@Monitor_Imprimir_Balcao_Copa5 varchar(255) = NULL,
+@Monitor_Imprimir_Balcao_Copa6 varchar(255) = NULL,
+@Monitor_Imprimir_Balcao_Copa7 varchar(255) = NULL,
+@Monitor_Imprimir_Balcao_Copa8 varchar(255) = NULL,
+@Monitor_Imprimir_Balcao_Copa9 varchar(255) = NULL,
+@Monitor_Imprimir_Balcao_Copa10 varchar(255) = NULL,
+@Monitor_Imprimir_Entrega_Copa4 varchar(255) = NULL,
+@Monitor_Imprimir_Entrega_Copa5 varchar(255) = NULL,
+@Monitor_Imprimir_Entrega_Copa6 varchar(255) = NULL,
+@Monitor_Imprimir_Entrega_Copa7 varchar(255) = NULL,
+@Monitor_Imprimir_Entrega_Copa8 varchar(255) = NULL,
+@Monitor_Imprimir_Entrega_Copa9 varchar(255) = NULL,
+@Monitor_Imprimir_Entrega_Copa10 varchar(255) = NULL,
+@Bar decimal(18,4) = NULL,
+@Cozinha decimal(18,4) = NULL,
+@Nenhum decimal(18,4) = NULL,
+@Copa decimal(18,4) = NULL,
+@Copa2 decimal(18,4) = NULL,
+@Copa3 decimal(18,4) = NULL,
+@Copa4 decimal(18,4) = NULL,
+@Copa5 decimal(18,4) = NULL,
+@Copa6 decimal(18,4) = NULL,
+@Copa7 decimal(18,4) = NULL,
+@Copa8 decimal(18,4) = NULL,
+@Copa9 decimal(18,4) = NULL,
+@Copa10 decimal(18,4) = NULL,
+@Bar_S decimal(18,4) = NULL,
+@Cozinha_S decimal(18,4) = NULL,
+@Nenhum_S decimal(18,4) = NULL,
+@Copa_S decimal(18,4) = NULL,
+@Copa2_S decimal(18,4) = NULL,
+@Copa3_S decimal(18,4) = NULL,
+@Copa4_S decimal(18,4) = NULL,
+@Copa5_S decimal(18,4) = NULL,
+@Copa6_S decimal(18,4) = NULL,
+@Copa7_S decimal(18,4) = NULL,
+@Copa8_S decimal(18,4) = NULL,
+@Copa9_S decimal(18,4) = NULL,
+@Copa10_S decimal(18,4) = NULL
+AS
+UPDATE [Configurações Monitor] SET [Imprimir Monitor Mesa] = @Imprimir_Monitor_Mesa, [Imprimir Monitor Mesa Bar] = @Imprimir_Monitor_Mesa_Bar, [Imprimir Monitor Mesa Copa] = @Imprimir_Monitor_Mesa_Copa, [Imprimir Monitor Mesa Cozinha] = @Imprimir_Monitor_Mesa_Cozinha, [Imprimir Monitor Mesa Nenhum] = @Imprimir_Monitor_Mesa_Nenhum, [Imprimir Monitor Cartao] = @Imprimir_Monitor_Cartao, [Imprimir Monitor Cartao Bar] = @Imprimir_Monitor_Cartao_Bar, [Imprimir Monitor Cartao Copa] = @Imprimir_Monitor_Cartao_Copa, [Imprimir Monitor Cartao Cozinha] = @Imprimir_Monitor_Cartao_Cozinha, [Imprimir Monitor Cartao Nenhum] = @Imprimir_Monitor_Cartao_Nenhum, [Imprimir Monitor Balcao] = @Imprimir_Monitor_Balcao, [Imprimir Monitor Balcao Bar] = @Imprimir_Monitor_Balcao_Bar, [Imprimir Monitor Balcao Copa] = @Imprimir_Monitor_Balcao_Copa, [Imprimir Monitor Balcao Cozinha] = @Imprimir_Monitor_Balcao_Cozinha, [Imprimir Monitor Balcao Nenhum] = @Imprimir_Monitor_Balcao_Nenhum, [Imprimir Monitor Entrega] = @Imprimir_Monitor_Entrega, [Imprimir Monitor Entrega Bar] = @Imprimir_Monitor_Entrega_Bar, [Imprimir Monitor Entrega Copa] = @Imprimir_Monitor_Entrega_Copa, [Imprimir Monitor Entrega Cozinha] = @Imprimir_Monitor_Entrega_Cozinha, [Imprimir Monitor Entrega Nenhum] = @Imprimir_Monitor_Entrega_Nenhum, [Bar] = @Bar, [Cozinha] = @Cozinha, [Nenhum] = @Nenhum, [Copa] = @Copa, [Copa2] = @Copa2, [Copa3] = @Copa3, [Copa4] = @Copa4, [Copa5] = @Copa5, [Copa6] = @Copa6, [Copa7] = @Copa7, [Copa8] = @Copa8, [Copa9] = @Copa9, [Copa10] = @Copa10, [Bar S] = @Bar_S, [Cozinha S] = @Cozinha_S, [Nenhum S] = @Nenhum_S, [Copa S] = @Copa_S, [Copa2 S] = @Copa2_S, [Copa3 S] = @Copa3_S, [Copa4 S] = @Copa4_S, [Copa5 S] = @Copa5_S, [Copa6 S] = @Copa6_S, [Copa7 S] = @Copa7_S, [Copa8 S] = @Copa8_S, [Copa9 S] = @Copa9_S, [Copa10 S] = @Copa10_S
+GO
 CREATE PROCEDURE [Configuracao_Perifericos_Update]
 @Imprimir_Conferência_Produtos varchar(255) = NULL,
 @Não_Imprimir_Código_Interno_Cupom int = NULL,
@@ -7202,6 +7636,14 @@ CREATE PROCEDURE [Configuracao_Vendas_Update]
 AS
 UPDATE [Configurações Vendas] SET [Cobrar Serviço] = @Cobrar_Serviço, [Valor Serviço] = @Valor_Serviço, [Pedir Atendente] = @Pedir_Atendente, [Cobrar Frações Pelo Preço Maior] = @Cobrar_Frações_Pelo_Preço_Maior, [Enter Para Cardápio] = @Enter_Para_Cardápio, [Não Imprimir Produtos F3] = @Não_Imprimir_Produtos_F3, [Ocultar Detalhes Mapa] = @Ocultar_Detalhes_Mapa, [Bloquear Enter Para Mapa] = @Bloquear_Enter_Para_Mapa, [Baixar Estoque On Line] = @Baixar_Estoque_On_Line, [Busca Padrão Pendura] = @Busca_Padrão_Pendura, [Senha Para Cortesia] = @Senha_Para_Cortesia, [Texto Serviço] = @Texto_Serviço, [Checar Importação Tabela Produtos] = @Checar_Importação_Tabela_Produtos, [Checar Importação Clientes] = @Checar_Importação_Clientes, [Usar Observações por Subgrupo] = @Usar_Observações_por_Subgrupo, [Imprimir Comprovante de Transferência de Item] = @Imprimir_Comprovante_de_Transferência_de_Item, [Pedir Senha para Transferência de Item] = @Pedir_Senha_para_Transferência_de_Item, [Tecla de Atalho sem Quantidade] = @Tecla_de_Atalho_sem_Quantidade, [Não Carrega Ultimo Atendente] = @Não_Carrega_Ultimo_Atendente, [Pede Senha do Atendente] = @Pede_Senha_do_Atendente, [Trazer Itens Como Transferidos] = @Trazer_Itens_Como_Transferidos, [Imprimir Comprovante Cancelamento F9] = @Imprimir_Comprovante_Cancelamento_F9, [Aplicar Desconto Padrão Somente Subtotal] = @Aplicar_Desconto_Padrão_Somente_Subtotal, [Optar Por Repique] = @Optar_Por_Repique, [RS_Obriga_ID_Consumidor] = @RS_Obriga_ID_Consumidor, [PedirSomenteCPF] = @PedirSomenteCPF, [GravarServicoComoProduto] = @GravarServicoComoProduto, [ImpressaoPendente] = @ImpressaoPendente WHERE [Controle de Tablita] = @Controle_de_Tablita
 GO
+CREATE PROCEDURE [Configuracoes_Balcao_Seleciona]
+AS
+SELECT * FROM [Configurações Balcao]
+GO
+CREATE PROCEDURE [Configuracoes_Boqueta_Seleciona]
+AS
+SELECT * FROM [Configurações Boqueta]
+GO
 CREATE PROCEDURE [Configuracoes_Cartao_Seleciona]
 AS
 SELECT * FROM [Configurações Cartão]
@@ -7213,6 +7655,18 @@ GO
 CREATE PROCEDURE [Configuracoes_Controles_Seleciona]
 AS
 SELECT * FROM [Configurações Controles]
+GO
+CREATE PROCEDURE [Configuracoes_Convenio09_Select]
+AS
+SELECT * FROM [Configurações Convenio09]
+GO
+CREATE PROCEDURE [Configuracoes_Convenio09_Update]
+@TransmitirDadosReducaoZSefaz decimal(18,4) = NULL,
+@ProgramarHorarioVeraoImpressoraFiscal varchar(255) = NULL,
+@Ativar_Guilhotinha_Fechamento_Cupom bit = NULL,
+@ImprimeCupomAdicionalFechamento bit = NULL
+AS
+UPDATE [Configurações Convenio09] SET [TransmitirDadosReducaoZSefaz] = @TransmitirDadosReducaoZSefaz, [ProgramarHorarioVeraoImpressoraFiscal] = @ProgramarHorarioVeraoImpressoraFiscal, [Ativar Guilhotinha Fechamento Cupom] = @Ativar_Guilhotinha_Fechamento_Cupom, [ImprimeCupomAdicionalFechamento] = @ImprimeCupomAdicionalFechamento
 GO
 CREATE PROCEDURE [Configuracoes_Entrega]
 @p1 varchar(255) = NULL
@@ -7241,9 +7695,26 @@ CREATE PROCEDURE [Configuracoes_FidelidadeWeb_Update]
 AS
 UPDATE [ConfiguracoesFidelidadeWEB] SET [FidelidadeWeb] = @FidelidadeWeb, [ImprimirSaldo] = @ImprimirSaldo, [AbrirTelaFidelidadeWebAutomaticamente] = @AbrirTelaFidelidadeWebAutomaticamente, [DiasParaConsultarPontos] = @DiasParaConsultarPontos, [PontoDobroSemanaAniversario] = @PontoDobroSemanaAniversario
 GO
+CREATE PROCEDURE [Configuracoes_Financeiro_Seleciona]
+AS
+SELECT * FROM [Configurações Financeiro]
+GO
+CREATE PROCEDURE [Configuracoes_Fiscais_Seleciona]
+AS
+SELECT * FROM [Configurações Fiscais]
+GO
+CREATE PROCEDURE [Configuracoes_Fiscais_Update]
+@MultiplosPISeCOFINSporProduto decimal(18,4) = NULL
+AS
+UPDATE [Configurações Fiscais] SET [MultiplosPISeCOFINSporProduto] = @MultiplosPISeCOFINSporProduto
+GO
 CREATE PROCEDURE [Configuracoes_Geral]
 AS
 SELECT * FROM [Configurações Geral]
+GO
+CREATE PROCEDURE [Configuracoes_Monitor_Select]
+AS
+SELECT * FROM [Configurações Monitor]
 GO
 CREATE PROCEDURE [Configuracoes_Perifericos_Seleciona]
 AS
@@ -7342,7 +7813,7 @@ CREATE PROCEDURE [Conta_Corrente_Filtra_Grade]
 @DataBusca1 datetime = NULL,
 @DataBusca2 datetime = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Caixa] BETWEEN @DataBusca1 AND @DataBusca2
 GO
 CREATE PROCEDURE [Conta_Corrente_Listagem_Cliente]
 @Codigo decimal(18,4) = NULL,
@@ -7605,7 +8076,7 @@ CREATE PROCEDURE [Contas_Pagar_Filtra_DataVencimento]
 @Condicao2 datetime = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Atualização] BETWEEN @Condicao AND @Condicao2
 GO
 CREATE PROCEDURE [Contas_Pagar_Filtra_Grade_Numerico]
 @Pesquisa varchar(255) = NULL,
@@ -7669,7 +8140,7 @@ CREATE PROCEDURE [Contas_Pagar_Pagamento]
 @EmissaoPgto datetime = NULL,
 @Multiplo bit = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Atualização] BETWEEN @DataPgto AND @EmissaoPgto
 GO
 CREATE PROCEDURE [Contas_Pagar_Pagamento_Seleciona_Contas_Bancarias]
 @Loja int = NULL
@@ -7829,9 +8300,9 @@ AS
 SELECT * FROM [CST]
 GO
 CREATE PROCEDURE [CST_Deleta_Registro]
-@Código_CST int = NULL
+@Codigo int = NULL
 AS
-DELETE FROM [CST] WHERE [Código CST] = @Código_CST
+DELETE FROM [CST] WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [CST_Filtra_Grade]
 @Pesquisa varchar(255) = NULL,
@@ -7840,28 +8311,28 @@ AS
 SELECT * FROM [CST]
 GO
 CREATE PROCEDURE [CST_Inserir_Registro]
-@Código_CST int = NULL,
+@Codigo int = NULL,
 @Nome_CST varchar(255) = NULL,
 @p3 varchar(255) = NULL,
 @Operador varchar(255) = NULL,
 @CSOSN bit = NULL
 AS
-INSERT INTO [CST] ([Código CST], [Nome CST], [Operador]) VALUES (@Código_CST, @Nome_CST, @Operador)
+INSERT INTO [CST] ([Codigo], [Nome CST], [Operador]) VALUES (@Codigo, @Nome_CST, @Operador)
 GO
 CREATE PROCEDURE [CST_Seleciona_Registro]
-@Código_CST int = NULL,
+@Codigo int = NULL,
 @CSOSN bit = NULL
 AS
-SELECT * FROM [CST] WHERE (@Código_CST IS NULL OR [Código CST] = @Código_CST)
+SELECT * FROM [CST] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
 GO
 CREATE PROCEDURE [CST_Update_Registro]
-@Código_CST int = NULL,
+@Codigo int = NULL,
 @Nome_CST varchar(255) = NULL,
 @p3 varchar(255) = NULL,
 @Operador varchar(255) = NULL,
 @CSOSN bit = NULL
 AS
-UPDATE [CST] SET [Nome CST] = @Nome_CST, [Operador] = @Operador WHERE [Código CST] = @Código_CST
+UPDATE [CST] SET [Nome CST] = @Nome_CST, [Operador] = @Operador WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Desconto_Atualiza_Infos]
 @Mesa int = NULL,
@@ -8150,7 +8621,7 @@ CREATE PROCEDURE [ECF_Log_Item_Insert]
 @MovimentaEstoque bit = NULL,
 @GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [ECF Log] ([Nº Serie ECF], [Nº ECF], [coo], [CCF], [Numero Item], [ITEM], [Nome Item], [Quantidade], [Unidade], [Valor Unitario], [Desconto], [Acrescimo], [Valor Liquido], [Tributo], [Cancelado], [Quantidade Cancelada], [Valor Cancelado], [Cancelamento Acrescimo], [Decimal Quantidade], [Decimal Valor], [DATA MOVIMENTO], [Data Hora Venda], [nº caixa], [Nº Loja], [cupom fiscal], [PED], [cnfm], [CFOP], [CST], [nf-e], [ValorPIS], [BaseCalculoPIS], [CST PIS], [BaseCalculoPIS], [ValorPIS], [PIS PERCENTUAL], [TIPO ITEM], [CST COFINS], [COFINS TIPO CALCULO], [COFINS VALOR], [COFINS PERCENTUAL], [TIPO EMISSAO], [CSOSN], [BC_ICMSST_Entrada], [BC_ICMSST_Entrada], [Cod_Fornecedor_ST], [NF_Fornec_ST], [Num_Serie_NF], [Gravar em Moviment], [GuidNfe], [Frete], [Seguro], [Aliquota], [BaseCalculoFinalICMS], [BaseCalculoFinalICMS], [ValorICMS], [PER REDUCAO BC ICMS], [AliquotaCredito], [CreditoICMS], [BaseCalcCOFINS], [COFINS VALOR], [MovimentaEstoque], [GuidVenda]) VALUES (@Nº_Serie_ECF_1, @Nº_ECF_2, @COO_3, @CCF_4, @Numero_Item_5, @Código_Item_6, @Nome_Item_7, @Quantidade_8, @Unidade_9, @Valor_Unitario_10, @Desconto_11, @Acrescimo_12, @Valor_Liquido_13, @Tributo_15, @Cancelado_16, @Quantidade_Cancelada_17, @Valor_Cancelado_18, @Cancelamento_Acrescimo_19, @Decimal_Quantidade_20, @Decimal_Valor_21, @Data_Movimento_22, @Data_Hora_Venda_23, @Nº_Caixa_24, @Nº_Loja_25, @Cupom_Fiscal_26, @PED_27, @CNFM_28, @CFOP_29, @CST_30, @NFe_31, @ValorPIS, @BaseCalculoPIS, @CST_PIS_32, @PIS_TIPO_CALCULO_33, @PIS_VALOR_34, @PIS_PERCENTUAL_35, @TIPO_ITEM_36, @CST_COFINS_37, @COFINS_TIPO_CALCULO_38, @COFINS_VALOR_39, @COFINS_PERCENTUAL_40, @TIPO_EMISSAO_42, @CSOSN, @BC_ICMSST_Entrada, @Valor_ICMSST_Entrada, @Cod_Fornecedor_ST, @NF_Fornec_ST, @Serie_NF_ST, @Gravar_em_Moviment_49, @GuidNfe, @Frete, @Seguro, @Aliquota_14, @BaseCalculoICMS, @BaseCalculoFinalICMS, @ValorICMS, @PER_REDUCAO_BC_ICMS_41, @AliquotaCredito, @CreditoICMS, @BaseCalcCOFINS, @ValorCOFINS, @MovimentaEstoque, @GuidVenda)
+INSERT INTO [ECF Log] ([Nº Serie ECF], [Nº ECF], [coo], [CCF], [Numero Item], [ITEM], [Nome Item], [Quantidade], [Unidade], [Valor Unitario], [Desconto], [Acrescimo], [Valor Liquido], [Tributo], [Cancelado], [Quantidade Cancelada], [Valor Cancelado], [Cancelamento Acrescimo], [Decimal Quantidade], [Decimal Valor], [DATA MOVIMENTO], [Data Hora Venda], [nº caixa], [Nº Loja], [cupom fiscal], [PED], [cnfm], [CFOP], [CST], [nf-e], [ValorPIS], [BaseCalculoPIS], [CST PIS], [PIS PERCENTUAL], [TIPO ITEM], [CST COFINS], [COFINS TIPO CALCULO], [COFINS VALOR], [COFINS PERCENTUAL], [TIPO EMISSAO], [CSOSN], [BC_ICMSST_Entrada], [Cod_Fornecedor_ST], [NF_Fornec_ST], [Num_Serie_NF], [Gravar em Moviment], [GuidNfe], [Frete], [Seguro], [Aliquota], [BaseCalculoFinalICMS], [ValorICMS], [PER REDUCAO BC ICMS], [AliquotaCredito], [CreditoICMS], [BaseCalcCOFINS], [MovimentaEstoque], [GuidVenda]) VALUES (@Nº_Serie_ECF_1, @Nº_ECF_2, @COO_3, @CCF_4, @Numero_Item_5, @Código_Item_6, @Nome_Item_7, @Quantidade_8, @Unidade_9, @Valor_Unitario_10, @Desconto_11, @Acrescimo_12, @Valor_Liquido_13, @Tributo_15, @Cancelado_16, @Quantidade_Cancelada_17, @Valor_Cancelado_18, @Cancelamento_Acrescimo_19, @Decimal_Quantidade_20, @Decimal_Valor_21, @Data_Movimento_22, @Data_Hora_Venda_23, @Nº_Caixa_24, @Nº_Loja_25, @Cupom_Fiscal_26, @PED_27, @CNFM_28, @CFOP_29, @CST_30, @NFe_31, @ValorPIS, @BaseCalculoPIS, @CST_PIS_32, @PIS_PERCENTUAL_35, @TIPO_ITEM_36, @CST_COFINS_37, @COFINS_TIPO_CALCULO_38, @COFINS_VALOR_39, @COFINS_PERCENTUAL_40, @TIPO_EMISSAO_42, @CSOSN, @BC_ICMSST_Entrada, @Cod_Fornecedor_ST, @NF_Fornec_ST, @Serie_NF_ST, @Gravar_em_Moviment_49, @GuidNfe, @Frete, @Seguro, @Aliquota_14, @BaseCalculoICMS, @ValorICMS, @PER_REDUCAO_BC_ICMS_41, @AliquotaCredito, @CreditoICMS, @BaseCalcCOFINS, @MovimentaEstoque, @GuidVenda)
 GO
 CREATE PROCEDURE [ECF_Log_Item_Update]
 @Nº_Serie_ECF varchar(255) = NULL,
@@ -8771,16 +9242,16 @@ CREATE PROCEDURE [Fechamento_Conta_Mesa_Cartao]
 @Imprimir varchar(255) = NULL,
 @Numero_Sequencia_9 int = NULL,
 @Loja_Cliente_13 varchar(255) = NULL,
-@Nº_Cupom_Central_14 int = NULL,
+@Nº_Cupom_Central_14 varchar(255) = NULL,
 @Validador_Desconto_15 decimal(18,4) = NULL,
 @Valor_Desconto_Combo decimal(18,4) = NULL,
 @Valor_Taxa_Entrega decimal(18,4) = NULL,
-@Valor_Desconto_7 decimal(18,4) = NULL,
+@Valor_Desconto_7 varchar(255) = NULL,
 @Operador_Desconto_10 varchar(255) = NULL,
 @Motivo_Desconto_11 decimal(18,4) = NULL,
 @Cliente_Desconto_12 decimal(18,4) = NULL
 AS
-SELECT * FROM [Fechamento de Caixa] WHERE (@Nº_Cupom_1 IS NULL OR [Nº Cupom] = @Nº_Cupom_1) AND (@Mesa_2 IS NULL OR [Mesa] = @Mesa_2) AND (@Nº_Pessoas_6 IS NULL OR [Nº Pessoas] = @Nº_Pessoas_6) AND (@Numero_Sequencia_9 IS NULL OR [Numero Sequencia] = @Numero_Sequencia_9) AND (@Loja_Cliente_13 IS NULL OR [Loja Cliente] = @Loja_Cliente_13) AND (@Nº_Cupom_Central_14 IS NULL OR [Nº Cupom] = @Nº_Cupom_Central_14)
+SELECT * FROM [Fechamento de Caixa] WHERE (@Nº_Cupom_1 IS NULL OR [Nº Cupom] = @Nº_Cupom_1) AND (@Mesa_2 IS NULL OR [Mesa] = @Mesa_2) AND (@Nº_Pessoas_6 IS NULL OR [Nº Pessoas] = @Nº_Pessoas_6) AND (@Numero_Sequencia_9 IS NULL OR [Numero Sequencia] = @Numero_Sequencia_9) AND (@Loja_Cliente_13 IS NULL OR [Loja Cliente] = @Loja_Cliente_13)
 GO
 CREATE PROCEDURE [Fechamento_Conta_Mudar_Operador]
 @Mesa int = NULL,
@@ -8871,7 +9342,7 @@ CREATE PROCEDURE [Folha_Inventario_filtra_relatorio]
 @PrecoMedio bit = NULL,
 @Detalhe_Data bit = NULL
 AS
-SELECT * FROM [Folha_Inventario] WHERE (@loja IS NULL OR [loja] = @loja)
+SELECT * FROM [Folha_Inventario] WHERE (@loja IS NULL OR [loja] = @loja) AND [data] BETWEEN @DataInicio AND @DataFim
 GO
 CREATE PROCEDURE [Folha_Inventario_Insert_Registro]
 @data datetime = NULL,
@@ -9390,25 +9861,46 @@ CREATE PROCEDURE [Gera_Cartoes_Encerra_Pedido]
 AS
 SELECT * FROM [pedido]
 GO
+CREATE PROCEDURE [getCombos]
+@p1 varchar(255) = NULL
+AS
+SELECT * FROM [Combo]
+GO
 CREATE PROCEDURE [getCombosEstoque]
 @p1 varchar(255) = NULL
 AS
-SELECT * FROM [Estoque]
+SELECT * FROM [Combo]
 GO
 CREATE PROCEDURE [GetCombosItensPorCombo]
 @p1 varchar(255) = NULL
 AS
 SELECT * FROM [Combo]
 GO
+CREATE PROCEDURE [getCombosSubgrupo]
+@p1 varchar(255) = NULL
+AS
+SELECT * FROM [Combo]
+GO
 CREATE PROCEDURE [GetProdutosAdicionais]
 @p1 decimal(18,4) = NULL,
-@Contador int = NULL,
+@Contador decimal(18,4) = NULL,
 @IsAdcional bit = NULL
 AS
-SELECT * FROM [Adicionais] WHERE (@Contador IS NULL OR [Contador] = @Contador)
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [GetProdutosHappyHour]
+@p1 decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [GetRecebimentoDebitoAutomatico]
+@p1 varchar(255) = NULL,
+@p2 varchar(255) = NULL
+AS
+SELECT * FROM [Recebimentos]
 GO
 CREATE PROCEDURE [Giro_Mesas_Inserir]
-@Loja decimal(18,4) = NULL,
+@Código_Loja int = NULL,
 @Data_Caixa datetime = NULL,
 @Periodo decimal(18,4) = NULL,
 @Caixa decimal(18,4) = NULL,
@@ -9418,7 +9910,7 @@ CREATE PROCEDURE [Giro_Mesas_Inserir]
 @Gravar_em_Moviment bit = NULL,
 @guidVendaGravar varchar(255) = NULL
 AS
-INSERT INTO [Giro de Mesas] ([Data Caixa], [Mesa], [Faturamento]) VALUES (@Data_Caixa, @Mesa, @Faturamento)
+INSERT INTO [Giro de Mesas] ([Código Loja], [Data Caixa], [Mesa], [Faturamento]) VALUES (@Código_Loja, @Data_Caixa, @Mesa, @Faturamento)
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Carrega_Grade]
 AS
@@ -9495,9 +9987,9 @@ CREATE PROCEDURE [Imprime_Monitor_Insert]
 @item_Count decimal(18,4) = NULL,
 @Frm_Venda varchar(255) = NULL,
 @item_Cancelado bit = NULL,
-@guid_Venda_Gravar varchar(255) = NULL
+@GuidVenda varchar(255) = NULL
 AS
-INSERT INTO [Imprime Monitor] ([item Codigo], [item Produto], [item Quantidade], [item Condimento], [Cupom Balcao], [Quantidade Produzida], [item Local], [item Apagado], [m Esa], [Entregar Mesa], [Cupom Entrega], [Retirada Balcao], [Nome Balcao], [item Um3], [item Count], [Frm Venda], [item Cancelado], [guid Venda Gravar]) VALUES (@item_Codigo, @item_Produto, @item_Quantidade, @item_Condimento, @Cupom_Balcao, @Quantidade_Produzida, @item_Local, @item_Apagado, @m_Esa, @Entregar_Mesa, @Cupom_Entrega, @Retirada_Balcao, @Nome_Balcao, @item_Um3, @item_Count, @Frm_Venda, @item_Cancelado, @guid_Venda_Gravar)
+INSERT INTO [Imprime Monitor] ([item Codigo], [item Produto], [item Quantidade], [item Condimento], [Cupom Balcao], [Quantidade Produzida], [item Local], [item Apagado], [m Esa], [Entregar Mesa], [Cupom Entrega], [Retirada Balcao], [Nome Balcao], [item Um3], [item Count], [Frm Venda], [item Cancelado], [GuidVenda]) VALUES (@item_Codigo, @item_Produto, @item_Quantidade, @item_Condimento, @Cupom_Balcao, @Quantidade_Produzida, @item_Local, @item_Apagado, @m_Esa, @Entregar_Mesa, @Cupom_Entrega, @Retirada_Balcao, @Nome_Balcao, @item_Um3, @item_Count, @Frm_Venda, @item_Cancelado, @GuidVenda)
 GO
 CREATE PROCEDURE [Imprime_Monitor_Select]
 AS
@@ -9528,12 +10020,12 @@ SELECT * FROM [Imprime Monitor] WHERE (@loja IS NULL OR [loja] = @loja)
 GO
 CREATE PROCEDURE [Imprime_Monitor_Update]
 @codigo float = NULL,
-@produto varchar(255) = NULL,
-@observação varchar(255) = NULL,
+@Código_Produto float = NULL,
+@Observação varchar(255) = NULL,
 @deleta bit = NULL,
 @contador int = NULL
 AS
-UPDATE [Imprime Monitor] SET [produto] = @produto, [observação] = @observação, [deleta] = @deleta WHERE [codigo] = @codigo AND [contador] = @contador
+UPDATE [Imprime Monitor] SET [Observação] = @Observação, [deleta] = @deleta WHERE [codigo] = @codigo AND [Código Produto] = @Código_Produto AND [contador] = @contador
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Carrega_Grade]
 AS
@@ -9660,10 +10152,10 @@ CREATE PROCEDURE [ItensHappyHour_AtualizaDisponivel]
 @flgEntradaSaida varchar(255) = NULL,
 @Qtde varchar(255) = NULL,
 @ContadorUnicoPai int = NULL,
-@ContadorUnicoFilho int = NULL,
+@ContadorUnicoFilho varchar(255) = NULL,
 @Mesa int = NULL
 AS
-SELECT * FROM [itenshappyhour] WHERE (@ContadorUnicoPai IS NULL OR [ContadorUnico] = @ContadorUnicoPai) AND (@ContadorUnicoFilho IS NULL OR [ContadorUnico] = @ContadorUnicoFilho) AND (@Mesa IS NULL OR [MESA] = @Mesa)
+SELECT * FROM [itenshappyhour] WHERE (@ContadorUnicoPai IS NULL OR [ContadorUnico] = @ContadorUnicoPai) AND (@Mesa IS NULL OR [MESA] = @Mesa)
 GO
 CREATE PROCEDURE [ItensHappyHour_DeleteF8]
 @MESA int = NULL
@@ -9732,7 +10224,7 @@ CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Data]
 @NomeConta decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Emissão] BETWEEN @VData AND @VData2
 GO
 CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Numero]
 @Pesquisa varchar(255) = NULL,
@@ -10390,11 +10882,11 @@ SELECT * FROM [Motivos Pontos Franquia]
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Inserir_Registro]
 @p1 datetime = NULL,
-@Config_Usuario_Nome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @Nome_Motivo varchar(255) = NULL,
 @Qtde_Pontos decimal(18,4) = NULL
 AS
-INSERT INTO [Motivos Pontos Franquia] ([Config Usuario Nome], [Nome Motivo], [Qtde Pontos]) VALUES (@Config_Usuario_Nome, @Nome_Motivo, @Qtde_Pontos)
+INSERT INTO [Motivos Pontos Franquia] ([Operador], [Nome Motivo], [Qtde Pontos]) VALUES (@Operador, @Nome_Motivo, @Qtde_Pontos)
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Seleciona_Registro]
 @Codigo float = NULL,
@@ -10405,11 +10897,11 @@ GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Update_Registro]
 @Código_Motivo int = NULL,
 @p2 datetime = NULL,
-@Config_Usuario_Nome varchar(255) = NULL,
+@Operador varchar(255) = NULL,
 @Nome_Motivo varchar(255) = NULL,
 @Qtde_Pontos decimal(18,4) = NULL
 AS
-UPDATE [Motivos Pontos Franquia] SET [Config Usuario Nome] = @Config_Usuario_Nome, [Nome Motivo] = @Nome_Motivo, [Qtde Pontos] = @Qtde_Pontos WHERE [Código Motivo] = @Código_Motivo
+UPDATE [Motivos Pontos Franquia] SET [Operador] = @Operador, [Nome Motivo] = @Nome_Motivo, [Qtde Pontos] = @Qtde_Pontos WHERE [Código Motivo] = @Código_Motivo
 GO
 CREATE PROCEDURE [Movimentacao_Cancela_F8]
 @MESA int = NULL,
@@ -10508,7 +11000,7 @@ CREATE PROCEDURE [NFE_ObterCuponsParaReferenciar]
 @COO int = NULL,
 @CpfCnpj varchar(255) = NULL
 AS
-SELECT * FROM [NFe] WHERE (@CodigoCliente IS NULL OR [Código Cliente] = @CodigoCliente)
+SELECT * FROM [NFe] WHERE (@CodigoCliente IS NULL OR [Código Cliente] = @CodigoCliente) AND [Data Movimento ECF] BETWEEN @DataInicial AND @DataFinal
 GO
 CREATE PROCEDURE [NFE_ObterItensCompletosCuponsParaReferenciar]
 @NumeroCupom varchar(255) = NULL,
@@ -10648,42 +11140,42 @@ AS
 INSERT INTO [Operacao Central de Entrega] ([Pedido Bloqueado], [Pedido Nao Bloqueado], [Pedido Expedido]) VALUES (@Pedido_Bloqueado, @Pedido_Nao_Bloqueado, @Pedido_Expedido)
 GO
 CREATE PROCEDURE [ORCAMENTO_Excluir_Item]
-@Orcamento_Atual varchar(255) = NULL,
+@Orcamento_Atual decimal(18,4) = NULL,
 @lst_Produto decimal(18,4) = NULL
 AS
 DELETE FROM [ORCAMENTO] WHERE [Orcamento Atual] = @Orcamento_Atual AND [lst Produto] = @lst_Produto
 GO
 CREATE PROCEDURE [ORCAMENTO_Inserir]
-@Orcamento_Atual varchar(255) = NULL,
+@Orcamento_Atual decimal(18,4) = NULL,
 @OrcamentoAtual varchar(255) = NULL,
-@Config_Usuario_Nome varchar(255) = NULL,
+@OPERADOR varchar(255) = NULL,
 @OrcamentoAtual2 varchar(255) = NULL,
 @OrcamentoAtual3 varchar(255) = NULL
 AS
-INSERT INTO [ORCAMENTO] ([Orcamento Atual], [Config Usuario Nome]) VALUES (@Orcamento_Atual, @Config_Usuario_Nome)
+INSERT INTO [ORCAMENTO] ([Orcamento Atual], [OPERADOR]) VALUES (@Orcamento_Atual, @OPERADOR)
 GO
 CREATE PROCEDURE [ORCAMENTO_Inserir_Item]
-@Orcamento_Atual varchar(255) = NULL,
+@Orcamento_Atual decimal(18,4) = NULL,
 @OrcamentoAtual varchar(255) = NULL,
-@Codigo_Produto float = NULL,
+@Código_Produto float = NULL,
 @Item_Atual decimal(18,4) = NULL,
 @Valor_Desconto decimal(18,4) = NULL,
 @ItemAtual decimal(18,4) = NULL,
-@Config_Usuario_Nome varchar(255) = NULL,
+@OPERADOR varchar(255) = NULL,
 @ItemAtual2 decimal(18,4) = NULL,
-@Desconto_Socio_Torcedor decimal(18,4) = NULL,
+@DescontoSocioTorcedor decimal(18,4) = NULL,
 @OrcamentoAtual2 varchar(255) = NULL
 AS
-INSERT INTO [ORCAMENTO] ([Orcamento Atual], [Codigo Produto], [Item Atual], [Valor Desconto], [Config Usuario Nome], [Desconto Socio Torcedor]) VALUES (@Orcamento_Atual, @Codigo_Produto, @Item_Atual, @Valor_Desconto, @Config_Usuario_Nome, @Desconto_Socio_Torcedor)
+INSERT INTO [ORCAMENTO] ([Orcamento Atual], [Código Produto], [Item Atual], [Valor Desconto], [OPERADOR], [DescontoSocioTorcedor]) VALUES (@Orcamento_Atual, @Código_Produto, @Item_Atual, @Valor_Desconto, @OPERADOR, @DescontoSocioTorcedor)
 GO
 CREATE PROCEDURE [ORCAMENTO_Listar]
 @ID_ORCAMENTO int = NULL,
 @LOJA int = NULL
 AS
-SELECT * FROM [ORCAMENTO] WHERE (@ID_ORCAMENTO IS NULL OR [ID_ORCAMENTO] = @ID_ORCAMENTO) AND (@LOJA IS NULL OR [LOJA] = @LOJA)
+SELECT * FROM [ORCAMENTO] WHERE (@ID_ORCAMENTO IS NULL OR [ID_ORCAMENTO] = @ID_ORCAMENTO) AND (@LOJA IS NULL OR [Código Loja] = @LOJA)
 GO
 CREATE PROCEDURE [ORCAMENTO_TOTAIS]
-@Orcamento_Atual varchar(255) = NULL,
+@Orcamento_Atual decimal(18,4) = NULL,
 @Código_Loja int = NULL
 AS
 SELECT * FROM [ORCAMENTO] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
@@ -10765,6 +11257,15 @@ CREATE PROCEDURE [P_Inserir_EcfLogLocal]
 AS
 INSERT INTO [ECF Log Local] ([Acrescimo Subtotal], [BCICMS], [Frete], [DESCONTO SUBTOTAL], [Cod_Inf_Compl], [Desc_Obs_Vinculada], [codigo_cliente], [codigo_fornecedor], [CPF/CNPJ], [loja_cliente], [Nat_OP], [coo], [Num_Serie_NF], [Cancelado], [CancelamentoAcrescimo], [CCF], [CDC], [chave_nfe], [cnfm], [cupom fiscal], [DataCaixa], [DATA MOVIMENTO], [Data/Hora Emissao], [Emitido], [flgRateioRealizado], [GNF], [GravaremMoviment], [GRG], [GuidNFe], [Justificativa_Cancelamento], [nf-e], [nº caixa], [Nº ECF], [NFechamento], [Nº Loja], [Nº Serie ECF], [NomeAdquirente], [nomeSetorVenda], [num_cupom], [OrdemAplicacaoDesconto_Acrescimo], [PED], [Período], [Protocolo_NFe], [Seguro], [Sangria], [SimboloReferente], [SUBTOTAL DOCUMENTO], [Suprimento], [TaxaServico], [Tipo_Emissao], [TipoAcrescimo], [TipoDesconto], [TipoNota], [Total Documento], [ValorCOFINS], [ValorICMS], [ValorPIS], [Tipo_Destinatario], [Loja_Destinatario], [Dinheiro], [Cheque], [Cartao], [Ticket], [ContraVale], [Assinada], [Cortesia], [GuidVenda]) VALUES (@AcrescimoSubtotal, @BCICMS, @Frete, @DescontoSubtotal, @Cod_Inf_Compl, @Desc_Obs_Vinculada, @codigo_cliente, @codigo_fornecedor, @CPF_CNPJ, @loja_cliente, @Nat_OP, @COO, @Num_Serie_NF, @Cancelado, @CancelamentoAcrescimo, @CCF, @CDC, @chave_nfe, @CNFM, @CupomFiscal, @DataCaixa, @DataMovimento, @Data_HoraEmissao, @Emitido, @flgRateioRealizado, @GNF, @GravaremMoviment, @GRG, @GuidNfe, @Justificativa_Cancelamento, @NFe, @NCaixa, @NECF, @NFechamento, @NLoja, @NSerieECF, @NomeAdquirente, @nomeSetorVenda, @Num_Cupom, @OrdemAplicacaoDesconto_Acrescimo, @PED, @Período, @Protocolo_NFe, @Seguro, @Sangria, @SimboloReferente, @SubtotalDocumento, @Suprimento, @TaxaServico, @Tipo_Emissao, @TipoAcrescimo, @TipoDesconto, @TipoNota, @TotalDocumento, @ValorCOFINS, @ValorICMS, @ValorPIS, @Tipo_Destinatario, @Loja_Destinatario, @Dinheiro, @Cheque, @Cartao, @Ticket, @ContraVale, @Assinada, @Cortesia, @GuidVenda)
 GO
+CREATE PROCEDURE [P_OBTER_CST_VENDA]
+AS
+SELECT * FROM [CST]
+GO
+CREATE PROCEDURE [p_Obter_Loja_Por_ID]
+@LOJA int = NULL
+AS
+SELECT * FROM [Lojas] WHERE (@LOJA IS NULL OR [Loja] = @LOJA)
+GO
 CREATE PROCEDURE [Pagamento_Seleciona_Cartoes_Credito]
 @ConsumacaoServico decimal(18,4) = NULL,
 @p2 varchar(255) = NULL
@@ -10808,7 +11309,7 @@ CREATE PROCEDURE [Pedido_Compra_Edita]
 @Placa varchar(255) = NULL,
 @ModeloNF2 varchar(255) = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@NUMERO_NF IS NULL OR [NUMERO_NF] = @NUMERO_NF)
+SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@NUMERO_NF IS NULL OR [NUMERO_NF] = @NUMERO_NF) AND [Data Movimento ECF] BETWEEN @Entrega AND @Emissao
 GO
 CREATE PROCEDURE [PEDIDO_EXCLUIR_ITEM]
 @Código int = NULL,
@@ -11207,9 +11708,225 @@ CREATE PROCEDURE [Portaria_Update_Produto]
 AS
 UPDATE [Produto] SET [Data/Hora Venda] = @Data_Hora_Venda, [Cliente] = @Cliente WHERE [Loja Cliente] = @Loja_Cliente
 GO
+CREATE PROCEDURE [Proc_Rel_12_ProdutoCMV]
+@arzDataUmRelatorio datetime = NULL,
+@arzDataDoisRelatorio datetime = NULL,
+@CustoAtual bit = NULL,
+@Loja int = NULL,
+@Grupo varchar(255) = NULL,
+@SubGrupo varchar(255) = NULL,
+@ChkCortesias bit = NULL,
+@SelecaoLojas varchar(255) = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data/Hora Venda] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+GO
+CREATE PROCEDURE [Proc_Rel_1_VendasProdutos]
+@DataInicio varchar(255) = NULL
+AS
+SELECT * FROM [Movimentação]
+GO
+CREATE PROCEDURE [Proc_Rel_21_ContasAPagar]
+@Data1 datetime = NULL,
+@Data2 datetime = NULL,
+@Pagas bit = NULL,
+@Excluidas bit = NULL,
+@DataInicio varchar(255) = NULL,
+@Loja int = NULL,
+@Abertas bit = NULL
+AS
+SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Atualização] BETWEEN @Data1 AND @Data2
+GO
+CREATE PROCEDURE [Proc_Rel_22_ContasAPagarMensal]
+@Excluidas bit = NULL,
+@Pagas bit = NULL,
+@Abertas bit = NULL,
+@x01Campo varchar(255) = NULL,
+@DataEscolhida varchar(255) = NULL
+AS
+SELECT * FROM [Contas a Pagar]
+GO
+CREATE PROCEDURE [Proc_Rel_23_EstoqueProdutos]
+@ChkFornecedor bit = NULL,
+@Inventario bit = NULL,
+@ChkInsumos bit = NULL,
+@ChkProcessados bit = NULL,
+@EstoqueMaiorZero bit = NULL,
+@SelecaoLojas varchar(255) = NULL
+AS
+SELECT * FROM [Estoque]
+GO
 CREATE PROCEDURE [Proc_Rel_24_ListaProduto]
 @ChkExibirnoCardapio bit = NULL,
 @SelecaoLojaC decimal(18,4) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Proc_Rel_25_ProdutoCompostoProcessado]
+@ChkProcessados bit = NULL,
+@x01SelecaoLojas varchar(255) = NULL
+AS
+SELECT * FROM [Produto]
+GO
+CREATE PROCEDURE [Proc_Rel_26_Observacao]
+AS
+SELECT * FROM [Observações]
+GO
+CREATE PROCEDURE [Proc_Rel_2_ComissoesPeriodo]
+@arzDataUmRelatorio datetime = NULL,
+@arzDataDoisRelatorio datetime = NULL,
+@ChkSalao bit = NULL,
+@ChkEntrega bit = NULL,
+@ChkData bit = NULL,
+@Período varchar(255) = NULL,
+@x01SelecaoLojasC varchar(255) = NULL,
+@AtendenteAgente bit = NULL
+AS
+SELECT * FROM [Comissões] WHERE [Data Caixa] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+GO
+CREATE PROCEDURE [Proc_Rel_31_Descontos]
+@arzDataUmRelatorio datetime = NULL,
+@arzDataDoisRelatorio datetime = NULL,
+@ChkCupom bit = NULL,
+@Código_Validador int = NULL,
+@ChkCaixa bit = NULL,
+@ChkPeriodo bit = NULL,
+@Operador varchar(255) = NULL,
+@ChkCortesias bit = NULL,
+@x01Replace varchar(255) = NULL
+AS
+SELECT * FROM [Descontos] WHERE (@Código_Validador IS NULL OR [Código Validador] = @Código_Validador) AND [Data Caixa] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+GO
+CREATE PROCEDURE [Proc_Rel_32_Sangrias]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@ChkCaixa bit = NULL,
+@ChkPeriodo bit = NULL,
+@ChkOperador bit = NULL,
+@SelecaoLojas varchar(255) = NULL
+AS
+SELECT * FROM [Sangrias Local]
+GO
+CREATE PROCEDURE [Proc_Rel_38_PedidoReimpresso]
+@arzDataUmRelatorio datetime = NULL,
+@arzDataDoisRelatorio datetime = NULL,
+@SelecaoLojas varchar(255) = NULL
+AS
+SELECT * FROM [pedido] WHERE [Data Movimento ECF] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+GO
+CREATE PROCEDURE [Proc_Rel_39_ContasCanceladas]
+@arzDataUmRelatorio datetime = NULL,
+@arzDataDoisRelatorio datetime = NULL,
+@SelecaoLojasC varchar(255) = NULL
+AS
+SELECT * FROM [Contas Canceladas] WHERE [Data Caixa] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+GO
+CREATE PROCEDURE [Proc_Rel_41_Inventario]
+@DtI varchar(255) = NULL,
+@DtF varchar(255) = NULL,
+@SelecaoLojaC varchar(255) = NULL
+AS
+SELECT * FROM [Inventario]
+GO
+CREATE PROCEDURE [Proc_Rel_42_TransferenciaEstoqueLoja]
+@StrDataInicio datetime = NULL,
+@strdataFim datetime = NULL,
+@Origem bit = NULL,
+@Destino bit = NULL,
+@Data datetime = NULL,
+@Operador varchar(255) = NULL,
+@Transferência bit = NULL,
+@Grupo bit = NULL,
+@Subgrupo bit = NULL,
+@PrecoUn bit = NULL,
+@x01SelecaoLojaC varchar(255) = NULL
+AS
+SELECT * FROM [Transferencia Estoques] WHERE [Data] BETWEEN @StrDataInicio AND @strdataFim
+GO
+CREATE PROCEDURE [Proc_Rel_43_TransferenciaEstoque]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Loja int = NULL,
+@Origem bit = NULL,
+@Destino bit = NULL,
+@Data datetime = NULL,
+@Operador varchar(255) = NULL,
+@Transferência bit = NULL,
+@Grupo bit = NULL,
+@Subgrupo bit = NULL,
+@PrecoUn bit = NULL,
+@x01SelecaoLojaC varchar(255) = NULL
+AS
+SELECT * FROM [Transferencia Estoques] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data] BETWEEN @DataInicio AND @DataFim
+GO
+CREATE PROCEDURE [Proc_Rel_48_GiroMesa]
+@arzDataUmRelatorio datetime = NULL,
+@arzDataDoisRelatorio datetime = NULL,
+@Licenca_Multilojas bit = NULL,
+@Data_Caixa datetime = NULL,
+@Periodo bit = NULL,
+@Caixa bit = NULL,
+@x01SelecaoLojasC varchar(255) = NULL
+AS
+SELECT * FROM [Giro de Mesas] WHERE [Data Caixa] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+GO
+CREATE PROCEDURE [Proc_Rel_50_FechamentoRecebidoFTP]
+@arzDataUmRelatorio datetime = NULL,
+@arzDataDoisRelatorio datetime = NULL,
+@Detalhe bit = NULL,
+@SelecaoLojas varchar(255) = NULL
+AS
+SELECT * FROM [Fechamento de Caixa] WHERE [Data/Hora Abertura] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+GO
+CREATE PROCEDURE [Proc_Rel_54_ProdutoOperador]
+@Promo_Data_Inicio datetime = NULL,
+@Promo_Data_Fim datetime = NULL,
+@Loja int = NULL,
+@Setor varchar(255) = NULL,
+@Data_Caixa datetime = NULL,
+@ChkPeriodo bit = NULL,
+@Caixa int = NULL,
+@Grupo varchar(255) = NULL,
+@SubGrupo varchar(255) = NULL,
+@x01SelecaoLojaC varchar(255) = NULL
+AS
+SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+GO
+CREATE PROCEDURE [Proc_Rel_6_FluxoCaixa]
+@arzDataUmRelatorio datetime = NULL,
+@arzDataDoisRelatorio datetime = NULL,
+@SelecaoLojas varchar(255) = NULL
+AS
+SELECT * FROM [Fluxo de Caixa] WHERE [Data] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+GO
+CREATE PROCEDURE [Proc_Rel_74_VendaProdutoAdicional]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@loja int = NULL,
+@DataCaixa bit = NULL,
+@Caixa bit = NULL,
+@Grupo varchar(255) = NULL,
+@Subgrupo varchar(255) = NULL,
+@infoGrupos varchar(255) = NULL
+AS
+SELECT * FROM [Movimentação] WHERE (@loja IS NULL OR [loja] = @loja) AND [Data/Hora] BETWEEN @DataInicio AND @DataFim
+GO
+CREATE PROCEDURE [Proc_Rel_79_ClientesComDevolucaoAtrasada]
+@Operador varchar(255) = NULL,
+@NaoDevolvidos bit = NULL,
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL
+AS
+SELECT * FROM [Clientes] WHERE [Data Atualização] BETWEEN @DataInicio AND @DataFim
+GO
+CREATE PROCEDURE [Proc_Rel_91_PedidosOnline]
+@SelecaoEstadoInicio varchar(255) = NULL,
+@SelecaoEstadoFim varchar(255) = NULL,
+@Loja int = NULL
+AS
+SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Movimento ECF] BETWEEN @SelecaoEstadoInicio AND @SelecaoEstadoFim
+GO
+CREATE PROCEDURE [Proc_Rel_9_ProdutosCancelados]
+@Promo_Data_Inicio datetime = NULL
 AS
 SELECT * FROM [Produto]
 GO
@@ -11511,13 +12228,13 @@ CREATE PROCEDURE [Produtos_Inserir_Cancelamento]
 @TableLocal bit = NULL,
 @ItemCupom decimal(18,4) = NULL,
 @descontoSocioTorcedor decimal(18,4) = NULL,
-@guidVendaGravar varchar(255) = NULL,
+@GuidVenda varchar(255) = NULL,
 @null varchar(255) = NULL,
 @GuidNfe varchar(255) = NULL,
 @NumeroSerieECF varchar(255) = NULL,
 @COO varchar(255) = NULL
 AS
-INSERT INTO [Produto] ([Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Data/Hora Venda], [Comanda], [Situação], [Impresso], [Local Impressão], [Observação], [Período], [Operador], [Loja], [Data Caixa], [Cupom], [descontoSocioTorcedor], [GuidNfe], [COO]) VALUES (@Garçom, @Código_Produto, @Nome_Produto, @Quantidade, @Preço, @Data_Hora_Venda, @Comanda, @Situação, @Impresso, @Local_Impressão, @Observação, @Período, @Operador, @Loja, @Data_Caixa, @Cupom, @descontoSocioTorcedor, @GuidNfe, @COO)
+INSERT INTO [Produto] ([Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Data/Hora Venda], [Comanda], [Situação], [Impresso], [Local Impressão], [Observação], [Período], [Operador], [Loja], [Data Caixa], [Cupom], [descontoSocioTorcedor], [GuidVenda], [GuidNfe], [COO]) VALUES (@Garçom, @Código_Produto, @Nome_Produto, @Quantidade, @Preço, @Data_Hora_Venda, @Comanda, @Situação, @Impresso, @Local_Impressão, @Observação, @Período, @Operador, @Loja, @Data_Caixa, @Cupom, @descontoSocioTorcedor, @GuidVenda, @GuidNfe, @COO)
 GO
 CREATE PROCEDURE [Produtos_Insert_Cancelamento_ECF]
 @arzMesa decimal(18,4) = NULL,
@@ -11528,9 +12245,9 @@ CREATE PROCEDURE [Produtos_Insert_Cancelamento_ECF]
 @HoraExclusao datetime = NULL,
 @Delivery bit = NULL,
 @Nº_Cupom_Entrega int = NULL,
-@guidVendaGravar varchar(255) = NULL
+@GuidVenda varchar(255) = NULL
 AS
-INSERT INTO [Produto] ([Código], [Produto], [Quantidade], [Preço], [Nº Cupom Entrega]) VALUES (@Código, @Produto, @Quantidade, @Preço, @Nº_Cupom_Entrega)
+INSERT INTO [Produto] ([Código], [Produto], [Quantidade], [Preço], [Nº Cupom Entrega], [GuidVenda]) VALUES (@Código, @Produto, @Quantidade, @Preço, @Nº_Cupom_Entrega, @GuidVenda)
 GO
 CREATE PROCEDURE [Produtos_Pesquisa_Numerica]
 @Pesquisa varchar(255) = NULL,
@@ -11587,8 +12304,8 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @ToShortTimeString varchar(255) = NULL,
 @Loja int = NULL,
 @arzBAL bit = NULL,
-@Cartão decimal(18,4) = NULL,
-@Ticket decimal(18,4) = NULL,
+@Cartão bit = NULL,
+@Ticket bit = NULL,
 @Entregador varchar(255) = NULL,
 @CaixaNumero varchar(255) = NULL,
 @TempoEntrega datetime = NULL,
@@ -11952,7 +12669,7 @@ CREATE PROCEDURE [Sangrias_Local_Insert]
 @Cupom decimal(18,4) = NULL,
 @Operador varchar(255) = NULL,
 @Periodo decimal(18,4) = NULL,
-@Loja decimal(18,4) = NULL,
+@Código_Loja int = NULL,
 @Caixa decimal(18,4) = NULL,
 @diaCaixa datetime = NULL,
 @GravarMoviment bit = NULL,
@@ -11963,7 +12680,7 @@ CREATE PROCEDURE [Sangrias_Local_Insert]
 @SerieECF varchar(255) = NULL,
 @Explique varchar(255) = NULL
 AS
-INSERT INTO [Sangrias Local] ([Tipo Pagamento]) VALUES (@Tipo_Pagamento)
+INSERT INTO [Sangrias Local] ([Tipo Pagamento], [Código Loja]) VALUES (@Tipo_Pagamento, @Código_Loja)
 GO
 CREATE PROCEDURE [Selecao_Vendas_Verifica_Caixa_Finalizado]
 AS
@@ -12001,7 +12718,7 @@ AS
 SELECT * FROM [Setores]
 GO
 CREATE PROCEDURE [Setores_Deleta_Registro]
-@Codigo varchar(255) = NULL
+@Codigo int = NULL
 AS
 DELETE FROM [Setores] WHERE [Codigo] = @Codigo
 GO
@@ -12013,24 +12730,24 @@ SELECT * FROM [Setores]
 GO
 CREATE PROCEDURE [Setores_Inserir_Registro]
 @Nome varchar(255) = NULL,
-@Codigo varchar(255) = NULL,
-@Config_Usuario_Nome varchar(255) = NULL,
+@Codigo int = NULL,
+@Operador varchar(255) = NULL,
 @Data_Atualização datetime = NULL
 AS
-INSERT INTO [Setores] ([Nome], [Codigo], [Config Usuario Nome], [Data Atualização]) VALUES (@Nome, @Codigo, @Config_Usuario_Nome, @Data_Atualização)
+INSERT INTO [Setores] ([Nome], [Codigo], [Operador], [Data Atualização]) VALUES (@Nome, @Codigo, @Operador, @Data_Atualização)
 GO
 CREATE PROCEDURE [Setores_Seleciona_Registro]
-@Codigo varchar(255) = NULL
+@Codigo int = NULL
 AS
 SELECT * FROM [Setores] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
 GO
 CREATE PROCEDURE [Setores_Update_Registro]
-@Codigo varchar(255) = NULL,
+@Codigo int = NULL,
 @Nome varchar(255) = NULL,
 @Data_Atualização datetime = NULL,
-@Config_Usuario_Nome varchar(255) = NULL
+@Operador varchar(255) = NULL
 AS
-UPDATE [Setores] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Config Usuario Nome] = @Config_Usuario_Nome WHERE [Codigo] = @Codigo
+UPDATE [Setores] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [SetoresdeImpressaoRF_Seleciona]
 @valor varchar(255) = NULL
@@ -12060,7 +12777,7 @@ AS
 SELECT * FROM [Status CE]
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Carrega_Grade]
-@Codigo_Desconto decimal(18,4) = NULL
+@DESCONTO decimal(18,4) = NULL
 AS
 SELECT * FROM [Subgrupos Desconto]
 GO
@@ -12071,10 +12788,10 @@ AS
 DELETE FROM [Subgrupos Desconto] WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Inserir]
-@Codigo_Desconto decimal(18,4) = NULL,
+@DESCONTO decimal(18,4) = NULL,
 @Subgrupo varchar(255) = NULL
 AS
-INSERT INTO [Subgrupos Desconto] ([Codigo Desconto], [Subgrupo]) VALUES (@Codigo_Desconto, @Subgrupo)
+INSERT INTO [Subgrupos Desconto] ([DESCONTO], [Subgrupo]) VALUES (@DESCONTO, @Subgrupo)
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Verifica_Cadastrado]
 @Codigo float = NULL
@@ -12127,30 +12844,30 @@ AS
 SELECT * FROM [Terminal IP]
 GO
 CREATE PROCEDURE [Terminal_IP_Deleta_Registro]
-@Codigo varchar(255) = NULL
+@Codigo int = NULL
 AS
 DELETE FROM [Terminal IP] WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Terminal_IP_Inserir_Registro]
 @Nome varchar(255) = NULL,
-@Codigo varchar(255) = NULL,
-@Config_Usuario_Nome varchar(255) = NULL,
+@Codigo int = NULL,
+@Operador varchar(255) = NULL,
 @Data_Atualização datetime = NULL
 AS
-INSERT INTO [Terminal IP] ([Nome], [Codigo], [Config Usuario Nome], [Data Atualização]) VALUES (@Nome, @Codigo, @Config_Usuario_Nome, @Data_Atualização)
+INSERT INTO [Terminal IP] ([Nome], [Codigo], [Operador], [Data Atualização]) VALUES (@Nome, @Codigo, @Operador, @Data_Atualização)
 GO
 CREATE PROCEDURE [Terminal_IP_Seleciona_Registro]
-@Codigo varchar(255) = NULL
+@Codigo int = NULL
 AS
 SELECT * FROM [Terminal IP] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
 GO
 CREATE PROCEDURE [Terminal_IP_Update_Registro]
-@Codigo varchar(255) = NULL,
+@Codigo int = NULL,
 @Nome varchar(255) = NULL,
 @Data_Atualização datetime = NULL,
-@Config_Usuario_Nome varchar(255) = NULL
+@Operador varchar(255) = NULL
 AS
-UPDATE [Terminal IP] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Config Usuario Nome] = @Config_Usuario_Nome WHERE [Codigo] = @Codigo
+UPDATE [Terminal IP] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Ticket_1a1_ECF_Insert]
 @Nº_Ticket decimal(18,4) = NULL,
@@ -12527,7 +13244,7 @@ CREATE PROCEDURE [Vendas_Geral_Inserir_Produto]
 @PagoOnline decimal(18,4) = NULL,
 @ImprimirItem bit = NULL
 AS
-INSERT INTO [Movimentação] ([MESA], [Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Comanda], [Situação], [Local Impressão], [Observação], [Período], [Hora], [Observação Entrega], [telefone], [nomeCliente], [Forma Pagamento], [Operador], [Terminal], [1/3], [Composição], [Contador Inteiros], [Cobrar Serviço], [Cobrar Consumação], [Imposto], [Pontos], [Tributo], [Setor], [Promotor], [Créditos], [Taxa Entrega], [Impresso Fiscal], [Serie Fiscal], [Código Cliente], [Controle], [Troco], [Valor Desconto], [Retirada Balcão], [Horario Previsto], [Baixa de Estoque], [Tablita], [Mesa Original], [Numero Sequencia], [Gerado], [Loja Cliente], [ECF], [Impresso Pendente], [Data Movimento ECF], [Mesa Antes Tranferencia], [Capturado], [Preço Original], [Quantidade Original], [Adicional], [Código Adicional], [AdicionalMinimol], [cpfSocioTorcedor], [descontoSocioTorcedor], [eIngresso], [CPFCNPJ], [nomeCliente], [numPedido], [Encerrado], [Nome Balcão Pendente], [StatusPedido], [GuidNfe], [GuidAdicional], [Cod_ProdutoHappyHour], [Formulario], [guidVenda], [AcrescimoFracionado], [SubTotalItem], [TaxaServicoItem], [IdFracao], [PrecoPromocional], [CpfNoCupomFiscal], [CodigoIntegracao], [CodigoExterno], [PagoOnline], [ImprimirItem]) VALUES (@Mesa_1, @Garçom_2, @Código_Produto_3, @Nome_Produto_4, @Quantidade_5, @Preço_6, @Comanda_7, @Situação_8, @Local_Impressão_9, @Observação_10, @Período_11, @Hora_12, @Observação_Entrega_13, @Telefone_14, @Nome_Cliente_15, @Forma_Pagamento_16, @Operador_17, @Terminal_18, @1_3_19, @Composição_20, @Contador_Inteiros_21, @Cobrar_Serviço_22, @Cobrar_Consumação_23, @Imposto_24, @Pontos_25, @Tributo_26, @Setor_27, @Promotor_28, @Créditos_29, @Taxa_Entrega_30, @Impresso_Fiscal_31, @Serie_Fiscal_32, @Código_Cliente_33, @Controle_34, @Troco_35, @Valor_Desconto_36, @Retirada_Balcão_37, @Horario_Previsto_38, @Baixa_de_Estoque_39, @Tablita_40, @MesaOriginal_41, @Numero_Sequencia_42, @Gerado, @Loja_Cliente_44, @ECF_45, @Impresso_Pendente_46, @Data_Movimento_ECF_47, @Mesa_Antes_Tranferencia_48, @Capturado_49, @Preco_Original_50, @Quantidade_Original_51, @Adicional_52, @Código_Adicional_53, @AdicionalMinimol_54, @cpfSocioTorcedor_55, @descontoSocioTorcedor_56, @eIngresso_57, @cpfCnpj_58, @nomeCliente_59, @numPedido_62, @Encerrado_63, @nomeClientePendente_64, @StatusPedido_65, @GuidNfe_60, @GuidAdicional, @Cod_ProdutoHappyHour, @Formulario, @GuidVenda, @AcrescimoFracionado, @SubTotalItem, @TaxaServicoItem, @IdFracao, @PrecoPromocional, @CpfNoCupomFiscal, @CodigoIntegracao, @CodigoExterno, @PagoOnline, @ImprimirItem)
+INSERT INTO [Movimentação] ([MESA], [Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Comanda], [Situação], [Local Impressão], [Observação], [Período], [Hora], [Observação Entrega], [telefone], [nomeCliente], [Forma Pagamento], [Operador], [Terminal], [1/3], [Composição], [Contador Inteiros], [Cobrar Serviço], [Cobrar Consumação], [Imposto], [Pontos], [Tributo], [Setor], [Promotor], [Créditos], [Taxa Entrega], [Impresso Fiscal], [Serie Fiscal], [Código Cliente], [Controle], [Troco], [Valor Desconto], [Retirada Balcão], [Horario Previsto], [Baixa de Estoque], [Tablita], [Mesa Original], [Numero Sequencia], [Gerado], [Loja Cliente], [ECF], [Impresso Pendente], [Data Movimento ECF], [Mesa Antes Tranferencia], [Capturado], [Preço Original], [Quantidade Original], [Adicional], [Código Adicional], [AdicionalMinimol], [cpfSocioTorcedor], [descontoSocioTorcedor], [eIngresso], [CPFCNPJ], [numPedido], [Encerrado], [Nome Balcão Pendente], [StatusPedido], [GuidNfe], [GuidAdicional], [Cod_ProdutoHappyHour], [Formulario], [guidVenda], [AcrescimoFracionado], [SubTotalItem], [TaxaServicoItem], [IdFracao], [PrecoPromocional], [CpfNoCupomFiscal], [CodigoIntegracao], [CodigoExterno], [PagoOnline], [ImprimirItem]) VALUES (@Mesa_1, @Garçom_2, @Código_Produto_3, @Nome_Produto_4, @Quantidade_5, @Preço_6, @Comanda_7, @Situação_8, @Local_Impressão_9, @Observação_10, @Período_11, @Hora_12, @Observação_Entrega_13, @Telefone_14, @Nome_Cliente_15, @Forma_Pagamento_16, @Operador_17, @Terminal_18, @1_3_19, @Composição_20, @Contador_Inteiros_21, @Cobrar_Serviço_22, @Cobrar_Consumação_23, @Imposto_24, @Pontos_25, @Tributo_26, @Setor_27, @Promotor_28, @Créditos_29, @Taxa_Entrega_30, @Impresso_Fiscal_31, @Serie_Fiscal_32, @Código_Cliente_33, @Controle_34, @Troco_35, @Valor_Desconto_36, @Retirada_Balcão_37, @Horario_Previsto_38, @Baixa_de_Estoque_39, @Tablita_40, @MesaOriginal_41, @Numero_Sequencia_42, @Gerado, @Loja_Cliente_44, @ECF_45, @Impresso_Pendente_46, @Data_Movimento_ECF_47, @Mesa_Antes_Tranferencia_48, @Capturado_49, @Preco_Original_50, @Quantidade_Original_51, @Adicional_52, @Código_Adicional_53, @AdicionalMinimol_54, @cpfSocioTorcedor_55, @descontoSocioTorcedor_56, @eIngresso_57, @cpfCnpj_58, @numPedido_62, @Encerrado_63, @nomeClientePendente_64, @StatusPedido_65, @GuidNfe_60, @GuidAdicional, @Cod_ProdutoHappyHour, @Formulario, @GuidVenda, @AcrescimoFracionado, @SubTotalItem, @TaxaServicoItem, @IdFracao, @PrecoPromocional, @CpfNoCupomFiscal, @CodigoIntegracao, @CodigoExterno, @PagoOnline, @ImprimirItem)
 GO
 CREATE PROCEDURE [Vendas_Geral_Troca_Preco_Maior]
 @LeLista decimal(18,4) = NULL,
@@ -12694,6 +13411,10 @@ INSERT INTO [Lojas] ([Código Loja], [NOME LOJA], [Razão Social], [Estado], [Ci
 GO
 INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Senha], [Membro de Perfil], [Loja]) VALUES (1, 'ADMINISTRADOR', '', 0, 1)
 GO
+INSERT INTO [Configurações Balcao] ([Digitacao por Codigo no Touch]) VALUES (0)
+GO
+INSERT INTO [Configurações Boqueta] ([Imprimir Boqueta Balcao]) VALUES (0)
+GO
 INSERT INTO [Configurações Cartão] ([Busca Por Telefone na Portaria]) VALUES (0)
 GO
 INSERT INTO [Configurações Compras] ([Atualizar Custo dos Produtos Compostos]) VALUES (0)
@@ -12702,15 +13423,23 @@ INSERT INTO [Configurações Conta] ([Exibir Tempo Permanência]) VALUES (0)
 GO
 INSERT INTO [Configurações Controles] ([Obrigatoriedade_Regiao]) VALUES (0)
 GO
+INSERT INTO [Configurações Convenio09] ([TransmitirDadosReducaoZSefaz]) VALUES (0)
+GO
 INSERT INTO [Configurações Entrega] ([Ja Converteu Taxa de Entrega em Quantidade]) VALUES (0)
 GO
 INSERT INTO [Configurações Fechamento Caixa] ([Zerar Numero Cupom]) VALUES (0)
 GO
 INSERT INTO [Configurações Fidelidade] ([Servidor]) VALUES (NULL)
 GO
+INSERT INTO [Configurações Financeiro] ([Usar Controle Financeiro]) VALUES (0)
+GO
+INSERT INTO [Configurações Fiscais] ([MultiplosPISeCOFINSporProduto]) VALUES (0)
+GO
 INSERT INTO [Configurações Geral] ([Nº Loja]) VALUES (1)
 GO
 INSERT INTO [Configurações MelneLix] ([Usuario]) VALUES (NULL)
+GO
+INSERT INTO [Configurações Monitor] ([Imprimir Monitor Balcao]) VALUES (0)
 GO
 INSERT INTO [Configurações Periféricos] ([Porta ECF]) VALUES (0)
 GO

@@ -2,16 +2,18 @@
 # Creates the suite's databases on the SQL Server stand-in and loads the schema scripts of this
 # folder through its sqlcmd. MISTERCHEFNET's schema also serves DRAVEDEX and SELLERIONET, the
 # databases config/dravedex.ini and config/sellerionet.ini name. A database already present is
-# left as it is, so running this again changes nothing.
-#   database/load.sh            (starts the stand-in through stubs/SqlServer/service.sh)
+# left as it is, so running this again changes nothing; -f drops and loads them again.
+#   database/load.sh [-f]       (starts the stand-in through stubs/SqlServer/service.sh)
 set -euo pipefail
 here=$(cd "$(dirname "$0")" && pwd)
 stub=$here/../stubs/SqlServer
 "$stub/service.sh"
 sql() { "$stub/sqlcmd.sh" -S localhost -U sa "$@"; }
+again=${1:-}
 load() {
   local db=$1 file=$2
-  if sql -d master -Q "SELECT name FROM sysdatabases WHERE name = '$db'" | grep -qix "$db"; then
+  if [ "$again" = -f ]; then sql -d master -Q "DROP DATABASE [$db]" >/dev/null 2>&1 || true; fi
+  if sql -d master -Q "SELECT name FROM sysdatabases WHERE name = '$db'" | grep -ix "$db" >/dev/null; then
     echo "$db: present"
   else
     sql -d master -Q "CREATE DATABASE [$db]" >/dev/null
