@@ -1570,6 +1570,60 @@ CREATE TABLE [Configurações Monitor] (
 [Copa10 S] decimal(18,4) NULL DEFAULT 0
 )
 GO
+CREATE TABLE [Configurações Multilojas] (
+[Atualizar Preço de Compra na Transferencia] decimal(18,4) NULL DEFAULT 0,
+[Bloquear Cadastro de Ruas e CEP] varchar(10) NULL,
+[Cadastro Produtos Não Importar Adicionais] int NULL DEFAULT 0,
+[Cadastro Produtos Não Importar Codigo Referencia] int NULL DEFAULT 0,
+[Cadastro Produtos Não Importar Fornecedor] int NULL DEFAULT 0,
+[Cadastro Produtos Não Importar Local Impressão] int NULL DEFAULT 0,
+[Cadastro Produtos Não Importar Mais Vendidos] int NULL DEFAULT 0,
+[Cadastro Produtos Não Importar Nao Exibir Cardapio] int NULL DEFAULT 0,
+[Cadastro Produtos Não Importar Ordenação Touch] int NULL DEFAULT 0,
+[Cadastro Produtos Não Importar Preço Venda] decimal(18,4) NULL DEFAULT 0,
+[Cadastro Produtos Não Importar Promoções] int NULL DEFAULT 0,
+[Cadastro Produtos Não Importar Tributos] decimal(18,4) NULL DEFAULT 0,
+[EmailNotificacao] varchar(255) NULL,
+[EmailNotificacaoPorta] int NULL DEFAULT 0,
+[EmailNotificacaoRemetente] varchar(255) NULL,
+[EmailNotificacaoSSL] varchar(255) NULL,
+[EmailNotificacaoSenha] varchar(255) NULL,
+[EmailNotificacaoServidor] varchar(255) NULL,
+[Envia Arquivo XML] bit NULL DEFAULT 0,
+[Gerar Contas a Pagar na Transferência de Mercadorias] bit NULL DEFAULT 0,
+[Grupo Franquia] varchar(100) NULL,
+[Importar Pontos Cliente] decimal(18,4) NULL DEFAULT 0,
+[Importar Tabela Caixa] int NULL DEFAULT 0,
+[Importar Tabela Cartoes Ocorrencias] int NULL DEFAULT 0,
+[Importar Tabela Cartoes Pagos] decimal(18,4) NULL DEFAULT 0,
+[Importar Tabela Comissao] decimal(18,4) NULL DEFAULT 0,
+[Importar Tabela Conciliacao de Caixa] int NULL DEFAULT 0,
+[Importar Tabela Conta Cancelada] bit NULL DEFAULT 0,
+[Importar Tabela Conta Corrente Assinada] int NULL DEFAULT 0,
+[Importar Tabela Conta Reimpressa] int NULL DEFAULT 0,
+[Importar Tabela Contra Vale Emitido] int NULL DEFAULT 0,
+[Importar Tabela Desconto] decimal(18,4) NULL DEFAULT 0,
+[Importar Tabela Giro de Mesa] int NULL DEFAULT 0,
+[Importar Tabela Inventario] int NULL DEFAULT 0,
+[Importar Tabela Livro Fiscal] int NULL DEFAULT 0,
+[Importar Tabela Mapa Resumo] int NULL DEFAULT 0,
+[Importar Tabela Pedido Cancelado] bit NULL DEFAULT 0,
+[Importar Tabela Produto] int NULL DEFAULT 0,
+[Importar Tabela Sangrias] decimal(18,4) NULL DEFAULT 0,
+[Importar Tabela Transferencia Mesa] int NULL DEFAULT 0,
+[Replicacao_Por_Loja] int NULL DEFAULT 0,
+[Replicacao_Por_Mix] varchar(100) NULL,
+[ReplicarCadastro] varchar(100) NULL,
+[MultiLojas Gerar Contas Pagar Transferencia Mercadoria] varchar(100) NULL,
+[MultiLojas Importar Tabela Cartao Ocorrencia] decimal(18,4) NULL DEFAULT 0,
+[MultiLojas Nao Importar Preco Venda Estoque] decimal(18,4) NULL DEFAULT 0,
+[MultiLojas Importar Importar Ponto Cliente] int NULL DEFAULT 0,
+[MultiLojas Atualiza Preco Compra Tranferencia] decimal(18,4) NULL DEFAULT 0,
+[Multilojas ReplicaLoja] int NULL DEFAULT 0,
+[Multilojas ReplicaMix] varchar(100) NULL,
+[MultiLojas ReplicarCadastro] varchar(100) NULL
+)
+GO
 CREATE TABLE [Configurações Periféricos] (
 [Porta ECF] int NULL DEFAULT 0,
 [Modelo ECF] varchar(100) NULL,
@@ -1637,6 +1691,12 @@ CREATE TABLE [Configurações Rede] (
 [PedirAtendenteAgente] bit NULL DEFAULT 0,
 [Perguntar Nomes Recebimento Balcão] varchar(100) NULL,
 [Solicitar_CPF_No_Recebimento_Touch] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [Configurações Usuarios] (
+[Codigo] float NULL DEFAULT 0,
+[Operador] varchar(100) NULL,
+[Caixa] int NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Configurações Vendas] (
@@ -7553,6 +7613,50 @@ CREATE PROCEDURE [Configuracao_Monitor_Update]
 AS
 UPDATE [Configurações Monitor] SET [Imprimir Monitor Mesa] = @Imprimir_Monitor_Mesa, [Imprimir Monitor Mesa Bar] = @Imprimir_Monitor_Mesa_Bar, [Imprimir Monitor Mesa Copa] = @Imprimir_Monitor_Mesa_Copa, [Imprimir Monitor Mesa Cozinha] = @Imprimir_Monitor_Mesa_Cozinha, [Imprimir Monitor Mesa Nenhum] = @Imprimir_Monitor_Mesa_Nenhum, [Imprimir Monitor Cartao] = @Imprimir_Monitor_Cartao, [Imprimir Monitor Cartao Bar] = @Imprimir_Monitor_Cartao_Bar, [Imprimir Monitor Cartao Copa] = @Imprimir_Monitor_Cartao_Copa, [Imprimir Monitor Cartao Cozinha] = @Imprimir_Monitor_Cartao_Cozinha, [Imprimir Monitor Cartao Nenhum] = @Imprimir_Monitor_Cartao_Nenhum, [Imprimir Monitor Balcao] = @Imprimir_Monitor_Balcao, [Imprimir Monitor Balcao Bar] = @Imprimir_Monitor_Balcao_Bar, [Imprimir Monitor Balcao Copa] = @Imprimir_Monitor_Balcao_Copa, [Imprimir Monitor Balcao Cozinha] = @Imprimir_Monitor_Balcao_Cozinha, [Imprimir Monitor Balcao Nenhum] = @Imprimir_Monitor_Balcao_Nenhum, [Imprimir Monitor Entrega] = @Imprimir_Monitor_Entrega, [Imprimir Monitor Entrega Bar] = @Imprimir_Monitor_Entrega_Bar, [Imprimir Monitor Entrega Copa] = @Imprimir_Monitor_Entrega_Copa, [Imprimir Monitor Entrega Cozinha] = @Imprimir_Monitor_Entrega_Cozinha, [Imprimir Monitor Entrega Nenhum] = @Imprimir_Monitor_Entrega_Nenhum, [Bar] = @Bar, [Cozinha] = @Cozinha, [Nenhum] = @Nenhum, [Copa] = @Copa, [Copa2] = @Copa2, [Copa3] = @Copa3, [Copa4] = @Copa4, [Copa5] = @Copa5, [Copa6] = @Copa6, [Copa7] = @Copa7, [Copa8] = @Copa8, [Copa9] = @Copa9, [Copa10] = @Copa10, [Bar S] = @Bar_S, [Cozinha S] = @Cozinha_S, [Nenhum S] = @Nenhum_S, [Copa S] = @Copa_S, [Copa2 S] = @Copa2_S, [Copa3 S] = @Copa3_S, [Copa4 S] = @Copa4_S, [Copa5 S] = @Copa5_S, [Copa6 S] = @Copa6_S, [Copa7 S] = @Copa7_S, [Copa8 S] = @Copa8_S, [Copa9 S] = @Copa9_S, [Copa10 S] = @Copa10_S
 GO
+CREATE PROCEDURE [Configuracao_Multilojas_Update]
+@MultiLojas_Gerar_Contas_Pagar_Transferencia_Mercadoria varchar(255) = NULL,
+@MultiLojas_Importar_Tabela_Cartao_Ocorrencia decimal(18,4) = NULL,
+@MultiLojas_Importar_Tabela_Comissao varchar(255) = NULL,
+@MultiLojas_Importar_Tabela_Desconto varchar(255) = NULL,
+@MultiLojas_Importar_Tabela_Produto varchar(255) = NULL,
+@Importar_Tabela_Contra_Vale_Emitido int = NULL,
+@Importar_Tabela_Conciliacao_de_Caixa int = NULL,
+@MultiLojas_Importar_Tabela_Cartao_Ocorrencia2 varchar(255) = NULL,
+@MultiLojas_Importar_Tabela_Cartao_Pago varchar(255) = NULL,
+@Importar_Tabela_Conta_Cancelada bit = NULL,
+@Importar_Tabela_Pedido_Cancelado bit = NULL,
+@Importar_Tabela_Conta_Corrente_Assinada int = NULL,
+@Importar_Tabela_Livro_Fiscal int = NULL,
+@Importar_Tabela_Conta_Reimpressa int = NULL,
+@Importar_Tabela_Giro_de_Mesa int = NULL,
+@Importar_Tabela_Transferencia_Mesa int = NULL,
+@MultiLojas_Nao_Importar_Preco_Venda_Estoque decimal(18,4) = NULL,
+@MultiLojas_Nao_Importar_Tributos_Estoque varchar(255) = NULL,
+@MultiLojas_Nao_Importar_Local_Impressao_Estoque varchar(255) = NULL,
+@Bloquear_Cadastro_de_Ruas_e_CEP varchar(255) = NULL,
+@MultiLojas_Importar_Importar_Ponto_Cliente int = NULL,
+@MultiLojas_Importar_Importar_Sangrias varchar(255) = NULL,
+@Importar_Tabela_Mapa_Resumo int = NULL,
+@MultiLojas_Atualiza_Preco_Compra_Tranferencia decimal(18,4) = NULL,
+@MultiLojas_Nao_Importar_Adicionais_Estoque varchar(255) = NULL,
+@MultiLojas_Nao_Importar_Promocoes_Estoque varchar(255) = NULL,
+@MultiLojas_Nao_Importar_Ordenacao_Touch_Estoque varchar(255) = NULL,
+@MultiLojas_Nao_Importar_Mais_Vendidos_Estoque varchar(255) = NULL,
+@Cadastro_Produtos_Não_Importar_Fornecedor int = NULL,
+@Cadastro_Produtos_Não_Importar_Codigo_Referencia int = NULL,
+@Cadastro_Produtos_Não_Importar_Nao_Exibir_Cardapio int = NULL,
+@Multilojas_ReplicaLoja int = NULL,
+@Multilojas_ReplicaMix varchar(255) = NULL,
+@EmailNotificacao varchar(255) = NULL,
+@EmailNotificacaoRemetente varchar(255) = NULL,
+@EmailNotificacaoSenha varchar(255) = NULL,
+@EmailNotificacaoServidor varchar(255) = NULL,
+@EmailNotificacaoPorta int = NULL,
+@EmailNotificacaoSSL varchar(255) = NULL,
+@MultiLojas_ReplicarCadastro varchar(255) = NULL
+AS
+UPDATE [Configurações Multilojas] SET [MultiLojas Gerar Contas Pagar Transferencia Mercadoria] = @MultiLojas_Gerar_Contas_Pagar_Transferencia_Mercadoria, [MultiLojas Importar Tabela Cartao Ocorrencia] = @MultiLojas_Importar_Tabela_Cartao_Ocorrencia, [Importar Tabela Contra Vale Emitido] = @Importar_Tabela_Contra_Vale_Emitido, [Importar Tabela Conciliacao de Caixa] = @Importar_Tabela_Conciliacao_de_Caixa, [Importar Tabela Conta Cancelada] = @Importar_Tabela_Conta_Cancelada, [Importar Tabela Pedido Cancelado] = @Importar_Tabela_Pedido_Cancelado, [Importar Tabela Conta Corrente Assinada] = @Importar_Tabela_Conta_Corrente_Assinada, [Importar Tabela Livro Fiscal] = @Importar_Tabela_Livro_Fiscal, [Importar Tabela Conta Reimpressa] = @Importar_Tabela_Conta_Reimpressa, [Importar Tabela Giro de Mesa] = @Importar_Tabela_Giro_de_Mesa, [Importar Tabela Transferencia Mesa] = @Importar_Tabela_Transferencia_Mesa, [MultiLojas Nao Importar Preco Venda Estoque] = @MultiLojas_Nao_Importar_Preco_Venda_Estoque, [Bloquear Cadastro de Ruas e CEP] = @Bloquear_Cadastro_de_Ruas_e_CEP, [MultiLojas Importar Importar Ponto Cliente] = @MultiLojas_Importar_Importar_Ponto_Cliente, [Importar Tabela Mapa Resumo] = @Importar_Tabela_Mapa_Resumo, [MultiLojas Atualiza Preco Compra Tranferencia] = @MultiLojas_Atualiza_Preco_Compra_Tranferencia, [Cadastro Produtos Não Importar Fornecedor] = @Cadastro_Produtos_Não_Importar_Fornecedor, [Cadastro Produtos Não Importar Codigo Referencia] = @Cadastro_Produtos_Não_Importar_Codigo_Referencia, [Cadastro Produtos Não Importar Nao Exibir Cardapio] = @Cadastro_Produtos_Não_Importar_Nao_Exibir_Cardapio, [Multilojas ReplicaLoja] = @Multilojas_ReplicaLoja, [Multilojas ReplicaMix] = @Multilojas_ReplicaMix, [EmailNotificacao] = @EmailNotificacao, [EmailNotificacaoRemetente] = @EmailNotificacaoRemetente, [EmailNotificacaoSenha] = @EmailNotificacaoSenha, [EmailNotificacaoServidor] = @EmailNotificacaoServidor, [EmailNotificacaoPorta] = @EmailNotificacaoPorta, [EmailNotificacaoSSL] = @EmailNotificacaoSSL, [MultiLojas ReplicarCadastro] = @MultiLojas_ReplicarCadastro
+GO
 CREATE PROCEDURE [Configuracao_Perifericos_Update]
 @Imprimir_Conferência_Produtos varchar(255) = NULL,
 @Não_Imprimir_Código_Interno_Cupom int = NULL,
@@ -7590,6 +7694,14 @@ CREATE PROCEDURE [Configuracao_Perifericos_Update]
 @ImprimirRelatoriosImpressoraCaixa bit = NULL
 AS
 UPDATE [Configurações Periféricos] SET [Imprimir Conferência Produtos] = @Imprimir_Conferência_Produtos, [Não Imprimir Código Interno Cupom] = @Não_Imprimir_Código_Interno_Cupom, [Modelo ECF] = @Modelo_ECF, [Modelo Gaveta] = @Modelo_Gaveta, [Serial Display Torre Cliente] = @Serial_Display_Torre_Cliente, [Modelo PinPad Pendura] = @Modelo_PinPad_Pendura, [Modelo Etiqueta Balança] = @Modelo_Etiqueta_Balança, [Caminho TEF Discado] = @Caminho_TEF_Discado, [Dividir Vários Cupons Para Cartão Crédito] = @Dividir_Vários_Cupons_Para_Cartão_Crédito, [Serial PinPad Pendura] = @Serial_PinPad_Pendura, [Balança Porta Serial] = @Balança_Porta_Serial, [Balança Bits por Segundo] = @Balança_Bits_por_Segundo, [Balança Paridade] = @Balança_Paridade, [Balança Bits de Dados] = @Balança_Bits_de_Dados, [Balança Bits de Parada] = @Balança_Bits_de_Parada, [Senha Abertura Gaveta] = @Senha_Abertura_Gaveta, [Caminho TEF Hipercard] = @Caminho_TEF_Hipercard, [IPServidorTEF] = @IPServidorTEF, [CaminhoArquivoIntegracaoCatraca] = @CaminhoArquivoIntegracaoCatraca, [MascaraIntegracaoCatraca] = @MascaraIntegracaoCatraca, [RecebimentoComanda] = @RecebimentoComanda, [ImprimirRelatoriosImpressoraCaixa] = @ImprimirRelatoriosImpressoraCaixa WHERE [Controle Abertura Gaveta] = @Controle_Abertura_Gaveta AND [Número Vias TEF] = @Número_Vias_TEF AND [CodigoEmpresaTEF] = @CodigoEmpresaTEF
+GO
+CREATE PROCEDURE [Configuracao_Usuarios_Inserir]
+@Codigo float = NULL,
+@Operador varchar(255) = NULL,
+@p3 datetime = NULL,
+@Caixa int = NULL
+AS
+INSERT INTO [Configurações Usuarios] ([Codigo], [Operador], [Caixa]) VALUES (@Codigo, @Operador, @Caixa)
 GO
 CREATE PROCEDURE [Configuracao_Vendas_Update]
 @Cobrar_Serviço bit = NULL,
@@ -7716,6 +7828,10 @@ CREATE PROCEDURE [Configuracoes_Monitor_Select]
 AS
 SELECT * FROM [Configurações Monitor]
 GO
+CREATE PROCEDURE [Configuracoes_Multilojas]
+AS
+SELECT * FROM [Configurações Multilojas]
+GO
 CREATE PROCEDURE [Configuracoes_Perifericos_Seleciona]
 AS
 SELECT * FROM [Configurações Periféricos]
@@ -7727,6 +7843,10 @@ GO
 CREATE PROCEDURE [Configuracoes_Tef_Seleciona]
 AS
 SELECT * FROM [ConfiguracoesTef]
+GO
+CREATE PROCEDURE [Configuracoes_Usuarios]
+AS
+SELECT * FROM [Configurações Usuarios]
 GO
 CREATE PROCEDURE [Configuracoes_Vendas_Seleciona]
 AS
@@ -13407,6 +13527,23 @@ CREATE PROCEDURE [FuncionariosAcessoSelect]
 AS
 SELECT * FROM [Funcionários Acesso] WHERE [Código Funcionário] = @Codigo AND (@Tela IS NULL OR @Tela = '' OR [Tela] = @Tela) AND [Loja] = @Loja
 GO
+CREATE PROCEDURE [Numero_Cupom_Gera_Sequencial]
+AS
+UPDATE [Nº Cupom Atual] SET [Nº Cupom Atual] = [Nº Cupom Atual] + 1
+SELECT [Nº Cupom Atual] FROM [Nº Cupom Atual]
+GO
+CREATE PROCEDURE [ConfiguracoesGeral_Versao_Update]
+@Versao varchar(100) = NULL
+AS
+UPDATE [Configurações Geral] SET [Versão Sistema] = @Versao
+GO
+CREATE PROCEDURE [Controle_Acesso_Update]
+@OperadorAnterior int = NULL,
+@Terminal int = NULL,
+@Operador int = NULL
+AS
+UPDATE [Controle Acesso] SET [Código Funcionário] = @Operador, [Data/Hora] = getdate() WHERE [Código Funcionário] = @OperadorAnterior
+GO
 INSERT INTO [Lojas] ([Código Loja], [NOME LOJA], [Razão Social], [Estado], [Cidade]) VALUES (1, 'LOJA 1', 'LOJA 1', 'SP', 'SAO PAULO')
 GO
 INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Senha], [Membro de Perfil], [Loja]) VALUES (1, 'ADMINISTRADOR', '', 0, 1)
@@ -13441,13 +13578,19 @@ INSERT INTO [Configurações MelneLix] ([Usuario]) VALUES (NULL)
 GO
 INSERT INTO [Configurações Monitor] ([Imprimir Monitor Balcao]) VALUES (0)
 GO
+INSERT INTO [Configurações Multilojas] ([Atualizar Preço de Compra na Transferencia]) VALUES (0)
+GO
 INSERT INTO [Configurações Periféricos] ([Porta ECF]) VALUES (0)
 GO
 INSERT INTO [Configurações Rede] ([Usar Web Service]) VALUES (0)
 GO
+INSERT INTO [Configurações Usuarios] ([Caixa]) VALUES (0)
+GO
 INSERT INTO [Configurações Vendas] ([Regime Especial]) VALUES (0)
 GO
 INSERT INTO [G-ECF Configurações] ([Porta ECF]) VALUES (0)
+GO
+INSERT INTO [Nº Cupom Atual] ([Nº Cupom Atual]) VALUES (0)
 GO
 INSERT INTO [Funcionarios Cadastro Telas] ([TELA], [MODULO]) VALUES
 ('ABERTURA DE CAIXA', 'RETAGUARDA'),
