@@ -237,19 +237,40 @@ class Executor : IDisposable
 
     MySqlCommand Cmd(string sql, Tradutor tr, Escopo e)
     {
-        if (log) Console.WriteLine($"[{spid}]   -> {sql}");
-        var c = new MySqlCommand(sql, cn);
-        foreach (var (nome, p) in tr.Parametros)
+        // variables go in as literals: MySqlConnector would escape backslashes, which MariaDB
+        // (NO_BACKSLASH_ESCAPES, as T-SQL strings) keeps as text
+        if (tr.Parametros.Count > 0)
         {
-            object v;
-            if (nome.StartsWith("@@")) v = ValorGlobal(nome);
-            else if (e.Vars.TryGetValue(nome, out var x)) v = x.Valor;
-            else if (sql.Contains(p)) throw new ErroSql(137, $"Must declare the scalar variable \"{nome}\".", 15);
-            else continue;
-            c.Parameters.AddWithValue(p, v ?? DBNull.Value);
+            var valores = new Dictionary<string, string>();
+            foreach (var (nome, p) in tr.Parametros)
+            {
+                object v;
+                if (nome.StartsWith("@@")) v = ValorGlobal(nome);
+                else if (e.Vars.TryGetValue(nome, out var x)) v = x.Valor;
+                else if (sql.Contains(p)) throw new ErroSql(137, $"Must declare the scalar variable \"{nome}\".", 15);
+                else continue;
+                valores[p] = Literal(v);
+            }
+            sql = Regex.Replace(sql, @"@v\d+_", m => valores.TryGetValue(m.Value, out var l) ? l : m.Value);
         }
-        return c;
+        if (log) Console.WriteLine($"[{spid}]   -> {sql}");
+        return new MySqlCommand(sql, cn);
     }
+
+    static string Literal(object v) => v switch
+    {
+        null or DBNull => "NULL",
+        string s => Tradutor.L(s),
+        bool b => b ? "1" : "0",
+        DateTime d => d.ToString("\\'yyyy-MM-dd HH:mm:ss.fff\\'", System.Globalization.CultureInfo.InvariantCulture),
+        TimeSpan t => "'" + t.ToString("c") + "'",
+        byte[] b => "X'" + Convert.ToHexString(b) + "'",
+        Guid g => "'" + g + "'",
+        double f => f.ToString("R", System.Globalization.CultureInfo.InvariantCulture),
+        float f => ((double)f).ToString("R", System.Globalization.CultureInfo.InvariantCulture),
+        IFormattable n => n.ToString(null, System.Globalization.CultureInfo.InvariantCulture),
+        _ => Tradutor.L(v.ToString())
+    };
 
     ErroSql Traduzir(MySqlException x, string sql)
     {
