@@ -57,7 +57,7 @@ Module FuncoesDadosBackup
         AtribuiLicencas = False
         Try
             Dim ComClientes As New ClassesSelleRioNet.ClasseFuncoesGerais
-            Dim ComCriptografia As New SegurancaSelleRio.ClasseCriptografia
+            Dim ComCriptografia As New SegurancaMisterChef.ClasseCriptografia
             Dim ComserialHD As String
 
             ComserialHD = ComCriptografia.RetornaSerialHD

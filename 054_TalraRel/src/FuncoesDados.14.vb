@@ -1,7 +1,7 @@
 Imports ClassesDraveDex.Configuracoes
 Imports TalraRel.VendasDados
 Imports System.Windows.Forms
-Imports SegurancaSelleRio.ClasseCriptografia
+Imports SegurancaMisterChef.ClasseCriptografia
 Imports System.Drawing.Printing
 Imports Util.NetworkDiscovery
 Imports RalreTix.Models
@@ -16,12 +16,12 @@ Partial Public Module FuncoesDados
     Function leSeguranca(ByVal valor As String, ByVal tela As Object) As Boolean 'Valor de leitura, pode ser entrada ou da licença
         Dim hdSerial As String
         Dim lnum As Integer
-        Dim criptografia As SegurancaSelleRio.ClasseCriptografia
+        Dim criptografia As SegurancaMisterChef.ClasseCriptografia
         Dim numeroSerie As String
         Dim ChaveAltera As String
         Dim validado As Boolean = False
         Try
-            criptografia = New SegurancaSelleRio.ClasseCriptografia
+            criptografia = New SegurancaMisterChef.ClasseCriptografia
             hdSerial = criptografia.RetornaSerialHD()
             validado = False
             ' The disk serial sits at 1131, width 100, and is compared in upper case. A mismatch

@@ -61,7 +61,7 @@ Public Class FRM_Licencas
     End Function
 
     Function PreparaDataset() As Boolean
-        Dim Cripto As SegurancaSelleRio.ClasseCriptografia
+        Dim Cripto As SegurancaMisterChef.ClasseCriptografia
         Dim TemErro As Boolean = False
 
         ' A new DataSet on each call keeps a reload from duplicating rows.
@@ -98,7 +98,7 @@ Public Class FRM_Licencas
 
         End If
 
-        Cripto = New SegurancaSelleRio.ClasseCriptografia
+        Cripto = New SegurancaMisterChef.ClasseCriptografia
 
         Dim SerialHd As String = Cripto.RetornaSerialHD()
         AdicionaItemLista("Computador", "Chave 1", SerialHd)

@@ -6,7 +6,7 @@ Partial Module FuncoesDados
         Try
 
             Dim serialHD As String
-            Dim sc As SegurancaSelleRio.ClasseCriptografia = New SegurancaSelleRio.ClasseCriptografia
+            Dim sc As SegurancaMisterChef.ClasseCriptografia = New SegurancaMisterChef.ClasseCriptografia
             serialHD = sc.RetornaSerialHD()
             Dim revalidado As Boolean = False
             If UCase(serialHD) <> Trim(UCase(Meio(valor, 1131, 100))) Then

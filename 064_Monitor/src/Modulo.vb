@@ -18,7 +18,7 @@ Module Modulo
 
         Try
 
-            Dim seguranca As New SegurancaSelleRio.ClasseCriptografia
+            Dim seguranca As New SegurancaMisterChef.ClasseCriptografia
             Dim sHD As String = seguranca.RetornaSerialHD
 
             'Verifica Serial HD

@@ -348,6 +348,10 @@ Namespace SegurancaMisterChef
         End Function
     End Class
 
+End Namespace
+
+Namespace SegurancaSelleRio
+
     Class DriveInfo
         Property Model As [String]
         Property SerialNumber As [String]
