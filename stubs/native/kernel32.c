@@ -197,3 +197,66 @@ int GetCurrentProcess(void)
 {
     return -1; /* the pseudo handle Windows gives for the calling process */
 }
+
+/* File handles and times (CreateFileA, SetFileTime, CloseHandle and the time conversions) for
+   the code that sets a file's last-write time: a handle is the file descriptor. */
+#include <fcntl.h>
+#include <sys/stat.h>
+#include <time.h>
+
+typedef struct { unsigned int low, high; } FILETIME_;
+typedef struct { short year, month, dayOfWeek, day, hour, minute, second, ms; } SYSTEMTIME_;
+
+#define EPOCH_1601 11644473600LL /* seconds from 1601-01-01 to 1970-01-01 */
+
+static long long ft_ticks(const FILETIME_ *ft) { return ((long long)ft->high << 32) | ft->low; }
+static void set_ticks(FILETIME_ *ft, long long t) { ft->low = (unsigned int)t; ft->high = (unsigned int)(t >> 32); }
+
+int CreateFileA(const char *name, unsigned int access, int share, int security, int disposition, int flags, int tmpl)
+{
+    static const int create[] = { 0, O_CREAT | O_EXCL, O_CREAT | O_TRUNC, 0, O_CREAT, O_TRUNC };
+    int mode = (access & 0x80000000u) && (access & 0x40000000u) ? O_RDWR : (access & 0x40000000u) ? O_WRONLY : O_RDONLY;
+    char *path = unix_path(name);
+    int fd = open(path, mode | (disposition > 0 && disposition < 6 ? create[disposition] : 0), 0644);
+    free(path);
+    return fd; /* -1 is INVALID_HANDLE_VALUE */
+}
+
+int CloseHandle(int handle)
+{
+    return close(handle) == 0;
+}
+
+/* The calendar fields read as UTC, in 100-ns ticks from 1601. */
+int SystemTimeToFileTime(const SYSTEMTIME_ *st, FILETIME_ *ft)
+{
+    struct tm tm = { .tm_year = st->year - 1900, .tm_mon = st->month - 1, .tm_mday = st->day,
+                     .tm_hour = st->hour, .tm_min = st->minute, .tm_sec = st->second };
+    set_ticks(ft, ((long long)timegm(&tm) + EPOCH_1601) * 10000000LL + st->ms * 10000LL);
+    return 1;
+}
+
+/* A time counted on this machine's clock becomes UTC, after its time zone and summer time. */
+int LocalFileTimeToFileTime(const FILETIME_ *local, FILETIME_ *utc)
+{
+    long long ticks = ft_ticks(local);
+    time_t secs = (time_t)(ticks / 10000000LL - EPOCH_1601);
+    struct tm tm;
+    gmtime_r(&secs, &tm);
+    tm.tm_isdst = -1;
+    set_ticks(utc, ((long long)mktime(&tm) + EPOCH_1601) * 10000000LL + ticks % 10000000LL);
+    return 1;
+}
+
+/* Only the last-write time is set; the creation and access arguments come as 0. */
+int SetFileTime(int handle, int creation, int lastAccess, const FILETIME_ *lastWrite)
+{
+    struct timespec times[2] = { { 0, UTIME_OMIT }, { 0, UTIME_OMIT } };
+    (void)creation; (void)lastAccess;
+    if (lastWrite) {
+        long long t = ft_ticks(lastWrite) - EPOCH_1601 * 10000000LL;
+        times[1].tv_sec = t / 10000000LL;
+        times[1].tv_nsec = (t % 10000000LL) * 100;
+    }
+    return futimens(handle, times) == 0;
+}
