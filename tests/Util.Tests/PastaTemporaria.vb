@@ -1,6 +1,11 @@
 Imports System.Globalization
 Imports System.IO
 Imports System.Threading
+Imports Xunit
+
+' The working folder is the process's own, so the tests that set it run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 
 ''' <summary>
 ''' Runs a test as the programs run: in a working folder of its own that holds the C:\Ms\...
