@@ -24,7 +24,15 @@ static class Servidor
         int porta = args.Length > 0 ? int.Parse(args[0]) : 1433;
         var l = new TcpListener(IPAddress.Loopback, porta);
         l.Start(100);
+        // "localhost" may resolve to ::1 first
+        try { var l6 = new TcpListener(IPAddress.IPv6Loopback, porta); l6.Start(100); new Thread(() => Aceitar(l6)) { IsBackground = true }.Start(); }
+        catch (SocketException) { }
         Console.WriteLine($"SQL Server stand-in on 127.0.0.1:{porta}, MariaDB at {Socket}");
+        Aceitar(l);
+    }
+
+    static void Aceitar(TcpListener l)
+    {
         while (true)
         {
             var c = l.AcceptTcpClient();

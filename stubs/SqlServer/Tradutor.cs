@@ -289,7 +289,7 @@ class Tradutor : TSqlFragmentVisitor
                 else if (de == 'd') s = $"DATE_FORMAT({valor}, '%b %e %Y %l:%i%p')";
                 else s = $"CAST({valor} AS CHAR)";
                 return tam > 0 ? $"LEFT({s}, {tam})" : s;
-            case "int": case "bigint": case "smallint": case "tinyint":
+            case "int": case "integer": case "bigint": case "smallint": case "tinyint":
                 return de == 't' ? $"CAST(TRIM({valor}) AS SIGNED)" : $"CAST(TRUNCATE({valor}, 0) AS SIGNED)";
             case "bit": return $"(({valor}) <> 0)";
             case "decimal": case "numeric": case "money": case "smallmoney":
@@ -297,16 +297,26 @@ class Tradutor : TSqlFragmentVisitor
                 int p = ps?.Count > 0 ? int.Parse(ps[0].Value) : nome.Contains("money") ? 19 : 18, e = ps?.Count > 1 ? int.Parse(ps[1].Value) : nome.Contains("money") ? 4 : 0;
                 return $"CAST({valor} AS DECIMAL({p},{e}))";
             case "float": case "real": return $"CAST({valor} AS DOUBLE)";
-            case "date": return fmt != null && de == 't' ? $"CAST(STR_TO_DATE({valor}, '{fmt}') AS DATE)" : $"CAST({valor} AS DATE)";
+            case "date": return de == 't' ? $"CAST({DeTexto(valor, est)} AS DATE)" : $"CAST({valor} AS DATE)";
             case "time": return $"CAST({valor} AS TIME)";
             case "datetime": case "smalldatetime": case "datetime2": case "datetimeoffset":
-                if (fmt != null && de == 't') return $"STR_TO_DATE({valor}, '{fmt}')";
+                if (de == 't' || de == '?' && est != null) return DeTexto(valor, est);
                 if (de == 'i' || de == 'n') return $"DATE_ADD('1900-01-01', INTERVAL ({valor}) * 86400000000 MICROSECOND)";
                 return $"CAST({valor} AS DATETIME(3))";
             case "varbinary": case "binary": case "image": return $"CAST({valor} AS BINARY)";
             case "uniqueidentifier": return $"CAST({valor} AS CHAR(36))";
             default: return valor;
         }
+    }
+
+    /// <summary>Text to datetime as SQL Server reads it: day first or month first by style, else year first.</summary>
+    static string DeTexto(string valor, int? estilo)
+    {
+        string ordem = estilo switch { 3 or 4 or 5 or 103 or 104 or 105 => "%d/%m/", 1 or 10 or 101 or 110 => "%m/%d/", _ => null };
+        string ano = estilo < 100 ? "%y" : "%Y";
+        if (ordem != null) return $"STR_TO_DATE(REGEXP_REPLACE({valor}, '[-.]', '/'), '{ordem}{ano} %H:%i:%s')";
+        if (estilo == null) return $"IF({valor} REGEXP '^ *[0-9]{{1,2}}/', STR_TO_DATE({valor}, '%m/%d/%Y %H:%i:%s'), CAST({valor} AS DATETIME(3)))";
+        return $"CAST({valor} AS DATETIME(3))";
     }
 
     static string Unidade(string parte) => parte.ToLowerInvariant() switch
