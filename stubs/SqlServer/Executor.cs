@@ -49,7 +49,7 @@ class Executor : IDisposable
     public Executor(MySqlConnection cn, TdsEscritor w, int spid)
     {
         this.cn = cn; this.w = w; this.spid = spid;
-        Exec("SET NAMES utf8mb4 COLLATE utf8mb4_uca1400_as_ci");
+        Exec("SET NAMES utf8mb4 COLLATE utf8mb4_uca1400_as_ci, SESSION wait_timeout = 31536000");
     }
 
     public void Dispose() => cn.Dispose();
@@ -124,7 +124,7 @@ class Executor : IDisposable
     public void Lote(string sql)
     {
         try { Texto(sql, new Escopo()); }
-        catch (ErroSql x) { Erro(x); w.Done(0xFD, TdsEscritor.DoneErro, 0, 0); return; }
+        catch (Exception x) { Erro(Falha(x, sql)); w.Done(0xFD, TdsEscritor.DoneErro, 0, 0); return; }
         w.Done(0xFD, 0, 0, 0);
     }
 
@@ -141,7 +141,7 @@ class Executor : IDisposable
             for (int i = 0; i < args.Count; i++)
                 if (args[i].Saida) saidas.Add((i, args[i], res.saidas.TryGetValue(i, out var v) ? v : DBNull.Value));
         }
-        catch (ErroSql x) { Erro(x); w.Done(0xFE, TdsEscritor.DoneErro, 0, 0); return; }
+        catch (Exception x) { Erro(Falha(x, nome)); w.Done(0xFE, TdsEscritor.DoneErro, 0, 0); return; }
         w.B(0x79); w.I32(ret);
         foreach (var (ordem, a, valor) in saidas)
         {
@@ -152,6 +152,20 @@ class Executor : IDisposable
             col.TipoInfo(w); col.Valor(w, valor);
         }
         w.Done(0xFE, 0, 0, 0);
+    }
+
+    /// <summary>Any failure as the SQL error the client gets.</summary>
+    ErroSql Falha(Exception x, string sql) => x switch
+    {
+        ErroSql e => e,
+        MySqlException m => Traduzir(m, sql),
+        _ => Registrar(x, sql)
+    };
+
+    ErroSql Registrar(Exception x, string sql)
+    {
+        Console.WriteLine($"[{spid}] {x}\n  {sql}");
+        return new ErroSql(50000, x.Message);
     }
 
     void Erro(ErroSql x)

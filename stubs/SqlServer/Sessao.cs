@@ -65,9 +65,18 @@ class Sessao
                     case 0x01: case 0x03: case 0x0E:
                         if ((status & 0x18) != 0) ex.Reiniciar(bancoLogin);
                         int ini = BitConverter.ToInt32(dados, 0);
-                        if (tipo == 0x01) ex.Lote(Encoding.Unicode.GetString(dados, ini, dados.Length - ini));
-                        else if (tipo == 0x03) Rpc(dados, ini);
-                        else Transacao(dados, ini);
+                        try
+                        {
+                            if (tipo == 0x01) ex.Lote(Encoding.Unicode.GetString(dados, ini, dados.Length - ini));
+                            else if (tipo == 0x03) Rpc(dados, ini);
+                            else Transacao(dados, ini);
+                        }
+                        catch (Exception e) when (e is not IOException)
+                        {
+                            Console.WriteLine($"[{spid}] {e.Message}");
+                            w.Mensagem(true, e is ErroSql x ? x.Numero : 50000, e is ErroSql y ? y.Classe : (byte)16, e.Message);
+                            w.Done(0xFD, TdsEscritor.DoneErro, 0, 0);
+                        }
                         w.Enviar(rede);
                         break;
                     case 0x06: w.Done(0xFD, TdsEscritor.DoneAtencao, 0, 0); w.Enviar(rede); break;
