@@ -16,7 +16,7 @@ if [ ! -S "$sock" ] || ! mariadb-admin --socket="$sock" -uroot ping >/dev/null 2
       --lower-case-table-names=1 >/dev/null
   fi
   # case-insensitive names and text, as SQL Server's default collation; backslashes are plain text
-  mariadbd --user=root --datadir="$data" --socket="$sock" --skip-networking \
+  setsid mariadbd --user=root --datadir="$data" --socket="$sock" --skip-networking \
     --pid-file="$data/mysqld.pid" --log-error="$data/error.log" \
     --lower-case-table-names=1 --character-set-server=utf8mb4 \
     --collation-server=utf8mb4_uca1400_as_ci \
@@ -32,9 +32,11 @@ mariadb --socket="$sock" -uroot -e "CREATE DATABASE IF NOT EXISTS master; CREATE
 if ! answers 1433; then
   dotnet build "$here/SqlServer.csproj" -nologo -v q >/dev/null || dotnet build "$here/SqlServer.csproj" -nologo -v q
   dll=$(dotnet msbuild "$here/SqlServer.csproj" -nologo -getProperty:TargetPath)
+  # runs from a copy, so that a later build of the solution does not write over it while it runs
+  rm -rf "$data/servidor" && cp -r "$(dirname "$dll")" "$data/servidor"
   # Windows paths the SQL names (backups) are taken relative to run/, as the programs see them
   mkdir -p "$here/../../run"
-  (cd "$here/../../run" && SQLSERVER_SOCKET="$sock" nohup dotnet "$dll" >>"$log" 2>&1 &)
+  (cd "$here/../../run" && SQLSERVER_SOCKET="$sock" setsid dotnet "$data/servidor/SqlServer.dll" >>"$log" 2>&1 &)
   for _ in $(seq 120); do answers 1433 && break; sleep 0.5; done
   answers 1433 || { echo "SQL Server stand-in did not start (see $log)" >&2; exit 1; }
 fi
