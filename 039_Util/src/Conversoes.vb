@@ -1,9 +1,12 @@
+Imports System.Runtime.CompilerServices
+
 Namespace Conversoes
 
     ''' <summary>
     ''' Turns typed values into the literals that the callers concatenate into T-SQL, and pads text
     ''' and numbers to fixed widths for printed and exported lines. Callers reach the members both
-    ''' as Util.Conversoes.Converters.X and as Util.Conversoes.X.
+    ''' as Util.Conversoes.Converters.X and as Util.Conversoes.X; the C# callers write crtNumero,
+    ''' C_numCampo and C_fixoCampo after the text.
     ''' </summary>
     Public Module Converters
 
@@ -12,6 +15,7 @@ Namespace Conversoes
         ''' <summary>
         ''' "1.234,56" becomes 1234.56. Nothing or blank gives 0.
         ''' </summary>
+        <Extension()>
         Public Function crtNumero(ByVal Texto As String) As String
             Try
                 If Texto = Nothing Then Return "0"
@@ -56,6 +60,7 @@ Namespace Conversoes
         ''' Comma-decimal text for SQL without a check: "1.234,56" becomes "1234.56". Nothing or
         ''' blank gives "0", or null with ComNull.
         ''' </summary>
+        <Extension()>
         Public Function C_numCampo(ByVal Campo As String, Optional ByVal ComNull As Boolean = False) As String
             Try
                 If Campo = Nothing OrElse Trim(Campo) = "" Then
@@ -166,6 +171,52 @@ Namespace Conversoes
             Return C_strCampo(Texto, False, 2)
         End Function
 
+        Public Function Formata_Texto_Nulo(ByVal Texto As String) As String
+            Return C_strCampo(Texto, True)
+        End Function
+
+        ''' <summary>
+        ''' C_strCampo with the case rule first: crtTextoTP(Texto, 3) keeps the text as typed.
+        ''' </summary>
+        Public Function crtTextoTP(ByVal Texto As String, ByVal TipoCase As Integer, Optional ByVal ComNull As Boolean = False) As String
+            Return C_strCampo(Texto, ComNull, TipoCase)
+        End Function
+
+        ''' <summary>
+        ''' A number when the value is one, otherwise quoted text; empty gives null with ComNull.
+        ''' </summary>
+        Public Function Formata_Variant_Dados(ByVal Valor As String, Optional ByVal ComNull As Boolean = False) As String
+            If Valor = Nothing OrElse Trim(Valor) = "" Then Return If(ComNull, "null", "''")
+            If IsNumeric(Valor) Then Return crtNumero(Valor)
+            Return crtTexto(Valor)
+        End Function
+
+        ''' <summary>
+        ''' A field of a data row as text (Nothing for DBNull) or, with C_Sql, as the SQL literal of
+        ''' its column type: BIT, DATETIME, SMALLDATETIME, the text types, any other as a number.
+        ''' </summary>
+        Public Function C_dsNullCampo(ByVal Dr As DataRow, ByVal Campo As String, Optional ByVal C_Sql As Boolean = False, Optional ByVal TipoCampo As String = "") As String
+            Try
+                Dim Sequencia As String = Nothing
+                If Not IsDBNull(Dr(Campo)) Then Sequencia = Dr(Campo)
+                If Not C_Sql Then Return Sequencia
+                Select Case UCase(TipoCampo)
+                    Case "BIT"
+                        If IsDBNull(Dr(Campo)) Then Return crtBooleano(False)
+                        Return crtBooleano(Sequencia)
+                    Case "DATETIME"
+                        Return crtdtHora(Sequencia)
+                    Case "SMALLDATETIME"
+                        Return crtData(Sequencia)
+                    Case "NVARCHAR", "CHAR", "NCHAR", "NTEXT", "TEXT", "VARCHAR"
+                        Return crtTextoNullo(Sequencia)
+                End Select
+                Return crtNumeroNullo(Sequencia)
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
+        End Function
+
 #End Region
 
 #Region "Booleanos"
@@ -240,6 +291,14 @@ Namespace Conversoes
             Return crtData(Campo)
         End Function
 
+        ''' <summary>
+        ''' '' for empty text, otherwise as crtData.
+        ''' </summary>
+        Public Function Formata_Data_Dados(ByVal texto As String) As String
+            If texto = "" Then Return "''"
+            Return crtData(texto)
+        End Function
+
         Public Function Formata_Data_Dados_ST(ByVal Texto As String, Optional ByVal Delimitador As String = "-", Optional ByVal ZerosEsquerda As Boolean = False) As String
             Try
                 If Not DataValida(Texto) Then Return "null"
@@ -258,6 +317,14 @@ Namespace Conversoes
         ''' current one. No date or a date before 1900 gives null.
         ''' </summary>
         Public Function crtdtHora(ByVal Texto As String) As String
+            Return Formata_DataHora_Dados_ST(Texto)
+        End Function
+
+        Public Function C_hourCampo(ByVal Campo As String) As String
+            Return Formata_DataHora_Dados_ST(Campo)
+        End Function
+
+        Public Function Formata_Data_Hora_Dados(ByVal Texto As String) As String
             Return Formata_DataHora_Dados_ST(Texto)
         End Function
 
@@ -328,6 +395,20 @@ Namespace Conversoes
             End Try
         End Function
 
+        Public Function C_Hora(ByVal Texto As String) As String
+            Return CHora2(Texto)
+        End Function
+
+        ''' <summary>
+        ''' A SQL date literal such as '2024-03-05 14:00:00' back as dd/MM/yyyy, with ComHora
+        ''' followed by HH:mm:ss; "" for no date.
+        ''' </summary>
+        Public Function Formata_Data_US_To_BR(ByVal Texto As String, Optional ByVal ComHora As Boolean = False) As String
+            Texto = Replace(Texto, "'", "")
+            If Not IsDate(Texto) Then Return ""
+            Return CDate(Texto).ToString(If(ComHora, "dd\/MM\/yyyy HH:mm:ss", "dd\/MM\/yyyy"))
+        End Function
+
 #End Region
 
 #Region "Tamanho fixo"
@@ -359,6 +440,7 @@ Namespace Conversoes
             Return crtTextoFixo(Texto, Tamanho, Alinhamento)
         End Function
 
+        <Extension()>
         Public Function C_fixoCampo(ByVal Texto As String, ByVal Tamanho As Integer, ByVal Alinhamento As Integer) As String
             Return crtTextoFixo(Texto, Tamanho, Alinhamento)
         End Function
