@@ -10,7 +10,7 @@ static class Catalogo
 {
     public static string Oid(string nome, string banco) => $"(CRC32(LOWER(CONCAT({banco}, '.', {nome}))) & 2147483647)";
 
-    const string Ocultos = "('information_schema','performance_schema','mysql','sys','tds')";
+    const string Ocultos = "('information_schema','performance_schema','mysql','sys','tds','test')";
     static string NomeTabela(string t) => $"IF({t}.table_type = 'BASE TABLE' AND {t}.table_comment <> '', {t}.table_comment, {t}.table_name)";
     static string NomeRestricao(string c, string t) => $"IF({c} = 'PRIMARY', CONCAT('PK_', {t}), {c})";
 

@@ -686,6 +686,8 @@ class Executor : IDisposable
                 return (0, saidas);
             case "sp_detach_db": case "sp_addlinkedserver": case "sp_addlinkedsrvlogin": case "sp_dropserver": case "sp_droplinkedsrvlogin":
             case "sp_serveroption": case "sp_addserver": case "sp_configure": case "sp_dboption": case "sp_reset_connection":
+            case "sp_addextendedproperty": case "sp_updateextendedproperty": case "sp_dropextendedproperty": case "sp_fulltext_database":
+            case "sp_addrolemember": case "sp_grantdbaccess": case "sp_addlogin": case "sp_changedbowner": case "sp_bindefault":
                 return (0, saidas);
         }
         var texto = TextoProcedimento(simples) ?? throw new ErroSql(2812, $"Could not find stored procedure '{simples}'.");
@@ -935,7 +937,9 @@ class Executor : IDisposable
                 }
                 return;
             case TruncateTableStatement tt: sql = "TRUNCATE TABLE " + tr.Nome(tt.TableName); break;
-            case AlterDatabaseStatement or BackupTransactionLogStatement or CheckpointStatement or ShutdownStatement or ReconfigureStatement: return;
+            case AlterDatabaseStatement or BackupTransactionLogStatement or CheckpointStatement or ShutdownStatement or ReconfigureStatement
+                or SecurityStatement or CreateUserStatement or CreateLoginStatement or AlterLoginStatement or CreateSchemaStatement
+                or AlterAuthorizationStatement or CreateRoleStatement or AlterRoleStatement: return;
             default:
                 if (s.GetType().Name.StartsWith("Set") || s.GetType().Name.StartsWith("AlterDatabase")) return;
                 sql = tr.T(s); break;

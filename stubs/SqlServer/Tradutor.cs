@@ -393,6 +393,7 @@ class Tradutor : TSqlFragmentVisitor
             "DB_ID" => () => a.Count == 0 ? Catalogo.Oid("DATABASE()", "") : Catalogo.Oid(A(0), ""),
             "SERVERPROPERTY" => () => L(Parte(a[0]).ToLowerInvariant() switch { "productversion" => "10.50.1600.1", "edition" => "Express Edition", "machinename" or "servername" => Servidor.Nome, _ => "" }),
             "DATABASEPROPERTYEX" or "DATABASEPROPERTY" => () => L(Parte(a[1]).ToLowerInvariant() switch { "recovery" => "SIMPLE", "status" => "ONLINE", "collation" => "SQL_Latin1_General_CP1_CI_AS", "updateability" => "READ_WRITE", "useraccess" => "MULTI_USER", _ => "" }),
+            "FULLTEXTSERVICEPROPERTY" => () => "0",
             "ERROR_MESSAGE" => () => ex.Global("@@ERROR_MESSAGE", this),
             "ERROR_NUMBER" => () => ex.Global("@@ERROR", this),
             _ => null
