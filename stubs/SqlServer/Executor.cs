@@ -549,6 +549,7 @@ class Executor : IDisposable
             case CloseCursorStatement cc: CursorDe(cc.Cursor.Name.Value).Linhas = null; break;
             case DeallocateCursorStatement dc2: cursores.Remove(dc2.Cursor.Name.Value); break;
             case LabelStatement or WaitForStatement: break;
+            case InsertBulkStatement ib: carga = tr.Nome(ib.To); break;
             case BackupDatabaseStatement bk: Backup(bk, tr, e); break;
             case ProcedureStatementBody or CreateFunctionStatement or AlterFunctionStatement or CreateOrAlterFunctionStatement or TriggerStatementBody:
                 GuardarProcedimento(s); break;
@@ -588,6 +589,38 @@ class Executor : IDisposable
             linhas = l.Count; return;
         }
         Consulta(tr.T(sel), tr, e);
+    }
+
+    string carga;
+
+    /// <summary>A bulk-load message (SqlBulkCopy) after its INSERT BULK: column metadata and rows, inserted into the table.</summary>
+    public void Carga(byte[] d)
+    {
+        var p = new TdsParametros(d, 0);
+        long n = 0;
+        try
+        {
+            if (carga == null || p.B() != 0x81) throw new ErroSql(4819, "Cannot bulk load. The bulk data stream was incorrectly specified as sorted or the data violates a uniqueness constraint.");
+            var tipos = new TdsParametros.TipoInfo[p.U16()]; var nomes = new string[tipos.Length];
+            for (int i = 0; i < tipos.Length; i++)
+            {
+                p.I32(); p.U16(); tipos[i] = p.Tipo();
+                if (tipos[i].T is 0x22 or 0x23 or 0x63) { int partes = p.B(); for (int k = 0; k < partes; k++) p.Unicode(p.U16()); }
+                nomes[i] = p.BVarchar();
+            }
+            var linhas = new List<string>();
+            while (!p.Fim && p.B() == 0xD1) linhas.Add("(" + string.Join(", ", tipos.Select(t => Literal(p.Valor(t, true).valor))) + ")");
+            string cols = string.Join(", ", nomes.Select(Tradutor.Q));
+            for (int i = 0; i < linhas.Count; i += 500)
+            {
+                string sql = $"INSERT INTO {carga} ({cols}) VALUES {string.Join(", ", linhas.Skip(i).Take(500))}";
+                using var c = new MySqlCommand(sql, cn);
+                try { n += c.ExecuteNonQuery(); } catch (MySqlException x) { throw Traduzir(x, sql[..Math.Min(sql.Length, 500)]); }
+            }
+        }
+        catch (Exception x) { Erro(Falha(x, "bulk load")); w.Done(0xFD, TdsEscritor.DoneErro, 0, 0); return; }
+        finally { carga = null; }
+        w.Done(0xFD, TdsEscritor.DoneContagem, 0, n);
     }
 
     // ---------- procedures ----------
@@ -679,6 +712,14 @@ class Executor : IDisposable
                     var tr = new Tradutor(Analisar("SELECT 1"), this);
                     Consulta("SELECT index_name AS index_name, IF(non_unique = 0, 'unique', 'nonclustered') AS index_description, GROUP_CONCAT(column_name ORDER BY seq_in_index SEPARATOR ', ') AS index_keys " +
                         $"FROM information_schema.statistics WHERE table_schema = DATABASE() AND table_name = {Tradutor.L(NomeSimples(Convert.ToString(args[0].valor)))} GROUP BY index_name, non_unique", tr, e);
+                    return (0, saidas);
+                }
+            case "sp_tablecollations": case "sp_tablecollations_90": case "sp_tablecollations_100":
+                {
+                    string t = NomeSimples(Convert.ToString(args[0].valor));
+                    var tr = new Tradutor(Analisar("SELECT 1"), this);
+                    string nulo = "CAST(NULL AS BINARY(5))", semNome = "CAST(NULL AS CHAR(128))";
+                    Consulta($"SELECT ordinal_position AS colid, column_name AS name, {nulo} AS tds_collation_100, {semNome} AS collation_100 FROM information_schema.columns WHERE table_schema = DATABASE() AND table_name = {Tradutor.L(t)} ORDER BY ordinal_position", tr, e);
                     return (0, saidas);
                 }
             case "sp_linkedservers":

@@ -79,6 +79,7 @@ class Sessao
                         }
                         w.Enviar(rede);
                         break;
+                    case 0x07: ex.Carga(dados); w.Enviar(rede); break;
                     case 0x06: w.Done(0xFD, TdsEscritor.DoneAtencao, 0, 0); w.Enviar(rede); break;
                 }
             }

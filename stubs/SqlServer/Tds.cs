@@ -219,18 +219,42 @@ class TdsParametros
     public string BVarchar() => Unicode(B());
 
     /// <summary>Reads TYPE_INFO and the value; returns the value and a SQL type name for it.</summary>
-    public (object valor, string tipo) Valor()
+    public (object valor, string tipo) Valor() => Valor(Tipo(), false);
+
+    /// <summary>TYPE_INFO: the type token, its length (or max length), precision and scale.</summary>
+    public record TipoInfo(byte T, int Tamanho, byte Precisao, byte Escala);
+
+    public TipoInfo Tipo()
     {
         byte t = B();
         int fixo = t switch { 0x30 => 1, 0x32 => 1, 0x34 => 2, 0x38 => 4, 0x7F => 8, 0x3B => 4, 0x3E => 8, 0x3A => 4, 0x3D => 8, 0x3C => 8, 0x7A => 4, 0x1F => 0, _ => -1 };
-        if (fixo >= 0) return Fixo(t, fixo == 0 ? null : Bytes(fixo));
+        if (fixo >= 0) return new(t, fixo, 0, 0);
         switch (t)
         {
+            case 0x26: case 0x68: case 0x6D: case 0x6F: case 0x6E: case 0x24: return new(t, B(), 0, 0);
+            case 0x6A: case 0x6C: { int n = B(); byte p = B(), e = B(); return new(t, n, p, e); }
+            case 0x28: return new(t, 3, 0, 0);
+            case 0x29: case 0x2A: case 0x2B: return new(t, 0, 0, B());
+            case 0xE7: case 0xEF: case 0xA7: case 0xAF: { int max = U16(); Bytes(5); return new(t, max, 0, 0); }
+            case 0xA5: case 0xAD: return new(t, U16(), 0, 0);
+            case 0x23: case 0x63: case 0x22: { int max = I32(); if (t != 0x22) Bytes(5); return new(t, max, 0, 0); }
+        }
+        throw new NotSupportedException($"tipo TDS 0x{t:X2}");
+    }
+
+    /// <summary>A value of the given type, as RPC parameters and bulk-load rows send it.</summary>
+    public (object valor, string tipo) Valor(TipoInfo ti, bool linha)
+    {
+        byte t = ti.T;
+        switch (t)
+        {
+            case 0x30: case 0x32: case 0x34: case 0x38: case 0x7F: case 0x3B: case 0x3E: case 0x3A: case 0x3D: case 0x3C: case 0x7A: case 0x1F:
+                return Fixo(t, ti.Tamanho == 0 ? null : Bytes(ti.Tamanho));
             case 0x26: case 0x68: case 0x6D: case 0x6F: case 0x6E: case 0x24:
-                { B(); int n = B(); if (n == 0) return (DBNull.Value, Nome(t, 0)); byte ft = t switch { 0x26 => n == 1 ? (byte)0x30 : n == 2 ? (byte)0x34 : n == 4 ? (byte)0x38 : (byte)0x7F, 0x68 => 0x32, 0x6D => n == 4 ? (byte)0x3B : (byte)0x3E, 0x6F => n == 4 ? (byte)0x3A : (byte)0x3D, 0x6E => n == 4 ? (byte)0x7A : (byte)0x3C, _ => 0x24 }; return Fixo(ft, Bytes(n)); }
+                { int n = B(); if (n == 0) return (DBNull.Value, Nome(t, 0)); byte ft = t switch { 0x26 => n == 1 ? (byte)0x30 : n == 2 ? (byte)0x34 : n == 4 ? (byte)0x38 : (byte)0x7F, 0x68 => 0x32, 0x6D => n == 4 ? (byte)0x3B : (byte)0x3E, 0x6F => n == 4 ? (byte)0x3A : (byte)0x3D, 0x6E => n == 4 ? (byte)0x7A : (byte)0x3C, _ => 0x24 }; return Fixo(ft, Bytes(n)); }
             case 0x6A: case 0x6C:
                 {
-                    B(); byte p = B(), e = B(); int n = B();
+                    byte p = ti.Precisao, e = ti.Escala; int n = B();
                     if (n == 0) return (DBNull.Value, $"decimal({p},{e})");
                     bool pos = B() == 1; var mag = new BigInteger(Bytes(n - 1), true, false);
                     var v = (decimal)mag / Coluna.Pot(e);
@@ -240,7 +264,7 @@ class TdsParametros
                 { int n = B(); if (n == 0) return (DBNull.Value, "date"); var b = Bytes(3); return (new DateTime(1, 1, 1).AddDays(b[0] | b[1] << 8 | b[2] << 16), "date"); }
             case 0x29: case 0x2A: case 0x2B:
                 {
-                    byte esc = B(); int n = B(); if (n == 0) return (DBNull.Value, t == 0x29 ? "time" : "datetime");
+                    byte esc = ti.Escala; int n = B(); if (n == 0) return (DBNull.Value, t == 0x29 ? "time" : "datetime");
                     int tl = n - (t == 0x29 ? 0 : 3) - (t == 0x2B ? 2 : 0);
                     var tb = new byte[8]; Array.Copy(Bytes(tl), tb, tl);
                     long ticks = BitConverter.ToInt64(tb); for (int i = esc; i < 7; i++) ticks *= 10;
@@ -251,25 +275,24 @@ class TdsParametros
                 }
             case 0xE7: case 0xEF: case 0xA7: case 0xAF: case 0xA5: case 0xAD:
                 {
-                    int max = U16(); bool texto = t != 0xA5 && t != 0xAD; if (texto) Bytes(5);
-                    bool uni = t == 0xE7 || t == 0xEF;
+                    bool texto = t != 0xA5 && t != 0xAD, uni = t == 0xE7 || t == 0xEF;
                     byte[] b;
-                    if (max == 0xFFFF) b = Plp();
+                    if (ti.Tamanho == 0xFFFF) b = Plp();
                     else { int n = U16(); b = n == 0xFFFF ? null : Bytes(n); }
                     string nome = texto ? (uni ? "nvarchar(max)" : "varchar(max)") : "varbinary(max)";
                     if (b == null) return (DBNull.Value, nome);
                     return (texto ? (uni ? Encoding.Unicode.GetString(b) : Encoding.Latin1.GetString(b)) : b, nome);
                 }
-            case 0x23: case 0x63: case 0x22:
+            default:
                 {
-                    I32(); if (t != 0x22) Bytes(5);
-                    int n = I32(); string nome = t == 0x22 ? "varbinary(max)" : "nvarchar(max)";
+                    string nome = t == 0x22 ? "varbinary(max)" : "nvarchar(max)";
+                    if (linha) { int ptr = B(); if (ptr == 0) return (DBNull.Value, nome); Bytes(ptr + 8); }
+                    int n = I32();
                     if (n == -1) return (DBNull.Value, nome);
                     var b = Bytes(n);
                     return (t == 0x22 ? b : t == 0x63 ? Encoding.Unicode.GetString(b) : Encoding.Latin1.GetString(b), nome);
                 }
         }
-        throw new NotSupportedException($"tipo TDS 0x{t:X2}");
     }
 
     byte[] Plp()
