@@ -218,6 +218,7 @@ class Tradutor : TSqlFragmentVisitor
     public override void Visit(InsertSpecification i)
     {
         if (i.InsertSource is ExecuteInsertSource) return;
+        if (i.InsertSource is ValuesInsertSource { IsDefaultValues: true }) { Regra(i, () => "INSERT INTO " + T(i.Target) + " () VALUES ()"); return; }
         Regra(i, () => "INSERT INTO " + T(i.Target) + (i.Columns.Count > 0 ? " (" + string.Join(", ", i.Columns.Select(T)) + ")" : "") + " " + T(i.InsertSource));
     }
 
