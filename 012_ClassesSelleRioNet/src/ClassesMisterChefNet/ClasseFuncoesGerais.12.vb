@@ -36,8 +36,8 @@ Partial Public Class ClasseFuncoesGerais
     ''' Separator placed after every header field. It must be set before
     ''' MontaCabecalhoArquivoImpressao is called, because the header lines are told apart by it.
     ''' </summary>
-    Public PulaLinhaImpressao As String
-    Private Shared Nullo As String
+    Public PulaLinhaImpressao As String = vbCrLf
+    Private Shared Nullo As String = ""
     ''' <summary>
     ''' True only when printing reports on the cashier printer is enabled and dsPafRequisitos has no
     ''' 'LII' item. If either lookup throws, the function returns False.

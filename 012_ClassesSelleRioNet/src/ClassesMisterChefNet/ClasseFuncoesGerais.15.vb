@@ -418,7 +418,7 @@ Partial Public Class ClasseFuncoesGerais
                     InsereControle &= Util.Conversoes.Converters.crtTexto(mEsa)
                     InsereControle &= "," & Util.Conversoes.Converters.crtTexto(OperadorFechamento)
 
-                    If Not BancoDados.Util.DBUtil.QueryExecuteBD(StringConexao, InsereControle, False, True, False) Then
+                    If Not DBUtil.QueryExecuteBD(StringConexao, InsereControle, False, True, False) Then
                         NumeroContaInsert = False
                         Exit Function
                     End If
@@ -497,7 +497,7 @@ Partial Public Class ClasseFuncoesGerais
                 InsereControle_ &= "," & crtNumeroNullo(TaxaEntrega)
                 InsereControle_ &= "," & crtNumero(descontoFidelidade)
 
-                If Not BancoDados.Util.DBUtil.QueryExecuteBD(StringConexao, InsereControle_, False, True, False) Then
+                If Not DBUtil.QueryExecuteBD(StringConexao, InsereControle_, False, True, False) Then
                     MsgBox("Erro ao inserir o registro de conta fechada !", MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
                     Exit Function
                 End If

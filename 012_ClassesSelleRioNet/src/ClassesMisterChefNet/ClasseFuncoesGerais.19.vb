@@ -7,7 +7,6 @@ Partial Public Class ClasseFuncoesGerais
 
 #Region "TOTALIZADORES FIXOS DE IMPRESSAO"
 
-    Private Shared VazioTxt As String
 
     Public TextoCaixaECF As String
 

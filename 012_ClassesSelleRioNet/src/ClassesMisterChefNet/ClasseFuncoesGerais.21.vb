@@ -315,18 +315,18 @@ Namespace ClassesMisterChefNet
                     ' instead of being copied. Only rows still flagged [Gravar em Moviment] = 1
                     ' are touched. The stamping runs before the remaining copies below.
                     sqlExec = "UPDATE [Conta Corrente Assinada] SET [Nº Fechamento] = " & C_numCampo(NumeroFechamento, False) & " WHERE [Nº Caixa Unificado] = " & C_numCampo(CxUnificado, False) & " AND [Gravar em Moviment] = 1"
-                    If Not BancoDados.Util.DBUtil.QueryExecuteBD(StringConnR, sqlExec, False, tratarErro, False) Then
+                    If Not DBUtil.QueryExecuteBD(StringConnR, sqlExec, False, tratarErro, False) Then
                         Return True
                     End If
                     'Retorna para o fechamento a sequencia da Conta Corrente Assinada
 
                     sqlExec = "UPDATE [Livros Fiscais] SET [Nº Fechamento] = " & C_numCampo(NumeroFechamento, False) & " WHERE [Nº Caixa] = " & C_numCampo(NumeroCaixa, False) & " AND [Gravar em Moviment] = 1"
-                    If Not BancoDados.Util.DBUtil.QueryExecuteBD(StringConnR, sqlExec, False, tratarErro, False) Then
+                    If Not DBUtil.QueryExecuteBD(StringConnR, sqlExec, False, tratarErro, False) Then
                         Return True
                     End If
                     'Retorna para o fechamento a sequencia das Maquinas no caixa Local
                     sqlExec = "UPDATE [Livros Fiscais Local] SET [Nº Fechamento] = " & C_numCampo(NumeroFechamento, False) & " WHERE [Nº Caixa] = " & C_numCampo(NumeroCaixa, False) & " AND [Gravar em Moviment] = 1"
-                    If Not BancoDados.Util.DBUtil.QueryExecuteBD(StringConnL, sqlExec, False, tratarErro, False) Then
+                    If Not DBUtil.QueryExecuteBD(StringConnL, sqlExec, False, tratarErro, False) Then
                         Return True
                     End If
                 End If

@@ -14,7 +14,6 @@ Imports System
 Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
     Public comTempECF As Boolean
-    Public ConfigUsuarioLoja As String
 
     Public Function GerarTerminaisAtalhosINI(ByVal Terminais) As Boolean
         Dim ValorRetorno As Boolean = False

@@ -141,7 +141,7 @@ Namespace ClassesMisterChefNet
                 ' Read before the stock update so the history records the quantity as it was
                 ' before the return.
                 quantidadeAnterior = GetQuantidadeAtualEstoque(ConnR, Cod, Loja, False, "")
-                BancoDados.Util.DBUtil.QueryExecuteBD(ConnR, "Execute  Estoque_Atualizar_Item_Estoque  " & Cod & " , " & Qtd & " , " & Loja & " , " & Contador_U & ", " & Encerrado, False, True, False)
+                DBUtil.QueryExecuteBD(ConnR, "Execute  Estoque_Atualizar_Item_Estoque  " & Cod & " , " & Qtd & " , " & Loja & " , " & Contador_U & ", " & Encerrado, False, True, False)
                 GravarHistoricoMovimentacaoEstoque(ConnR, Cod, quantidadeAnterior, strPrevio, "ENTRADA", "CANCELAMENTO", Loja, False, "")
             Next
 

@@ -28,7 +28,6 @@ Partial Public Class ClasseFuncoesGerais
 
     Public CupomEntrega As String
 
-    Public qln As String
 
     ''' <summary>
     ''' Builds and routes a cancellation slip for one table, card, counter or delivery order. It

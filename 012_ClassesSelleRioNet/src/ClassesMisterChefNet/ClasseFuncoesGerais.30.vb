@@ -552,7 +552,7 @@ Partial Public Class ClasseFuncoesGerais
             StrSql = StrSql & Util.Conversoes.Converters.crtNumero(Cupom)
             StrSql = StrSql & "," & Util.Conversoes.Converters.crtNumero(arzDestino)
 
-            If BancoDados.Util.DBUtil.QueryExecuteBD(StringConnR, StrSql, False, True, False) Then
+            If DBUtil.QueryExecuteBD(StringConnR, StrSql, False, True, False) Then
                 CupomBalcaoUpdate = True
             Else
                 CupomBalcaoUpdate = False

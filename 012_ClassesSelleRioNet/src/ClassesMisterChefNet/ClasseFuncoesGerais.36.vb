@@ -35,7 +35,6 @@ Partial Public Class ClasseFuncoesGerais
     Public CorG As String
     Public CorB As String
 
-    Public Property Normal As String
 
 #Region "Impressão"
 

@@ -22,8 +22,6 @@ Partial Public Class ClasseFuncoesGerais
 
 #Region "Declaração de Tipos"
 
-    Declare Function KeyBloqueado Lib "user32.dll" Alias "BlockInput" _
-      (ByVal Blk As Boolean) As Boolean
 
 
 #End Region

@@ -501,7 +501,7 @@ Partial Public Class ClasseFuncoesGerais
             SelectSQL = SelectSQL & "," & crtTexto(OrdemNFD)
             SelectSQL = SelectSQL & "," & crtTexto(SerieNFD)
             SelectSQL = SelectSQL & "," & crtTexto(SubserieNFD)
-            If BancoDados.Util.DBUtil.QueryExecuteBD(StringConnR, SelectSQL, Web, True, False) Then
+            If DBUtil.QueryExecuteBD(StringConnR, SelectSQL, Web, True, False) Then
                 Return True
             Else
                 Return False
@@ -532,7 +532,7 @@ Partial Public Class ClasseFuncoesGerais
             SelectSQL = SelectSQL & "," & crtBooleano(NFCe)
             SelectSQL = SelectSQL & "," & crtBooleano(SAT) 'true or false
             SelectSQL = SelectSQL & "," & crtTexto(chaveCFe)
-            If BancoDados.Util.DBUtil.QueryExecuteBD(StringConnR, SelectSQL, Web, True, False) Then
+            If DBUtil.QueryExecuteBD(StringConnR, SelectSQL, Web, True, False) Then
                 Return True
             Else
                 Return False

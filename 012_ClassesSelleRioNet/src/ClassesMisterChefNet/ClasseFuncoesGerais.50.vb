@@ -487,7 +487,6 @@ Partial Public Class ClasseFuncoesGerais
 
 #Region "DESENVOLVIMENTO"
 
-    Public SiteFidelidade As String
 
     Public Function TesteConexao(ByVal StringConexao As String) As Boolean
 
@@ -505,7 +504,7 @@ Partial Public Class ClasseFuncoesGerais
 
         Catch ex As Exception
 
-            If BancoDados.Util.DBUtil.temBanco() = False Then
+            If DBUtil.temBanco() = False Then
                 MsgBox("Não foi possível anexar o banco de dados, reinicie o Windows e tente novamente !", MsgBoxStyle.Exclamation, Config.paf_nome)
             Else
 
@@ -522,7 +521,7 @@ Partial Public Class ClasseFuncoesGerais
                     TesteConexao = True
                 Catch
 
-                    If BancoDados.Util.DBUtil.AtacharSQL(Config.dtBaseMDB, "C:\Ms\MisterChefNet\Dados\MISTERCHEFNET.MDF", "C:\Ms\MisterChefNet\Dados\MISTERCHEFNET_log.LDF") = False Then
+                    If DBUtil.AtacharSQL(Config.dtBaseMDB, "C:\Ms\MisterChefNet\Dados\MISTERCHEFNET.MDF", "C:\Ms\MisterChefNet\Dados\MISTERCHEFNET_log.LDF") = False Then
                         MsgBox("Não foi possível anexar o banco de dados, reinicie o Windows e tente novamente !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     End If
 
@@ -584,7 +583,7 @@ Partial Public Class ClasseFuncoesGerais
             Comando += "," & crtNumeroNullo(Esperado)
             Comando += "," & crtTexto(GrupoDRE)
 
-            If BancoDados.Util.DBUtil.QueryExecuteBD(StringConexao, Comando, TemWEB, True, False) = True Then
+            If DBUtil.QueryExecuteBD(StringConexao, Comando, TemWEB, True, False) = True Then
                 PlanoContaInsert = True
             Else
                 PlanoContaInsert = False

@@ -17,10 +17,6 @@ Imports ClassesMisterChefNet.IntegracaoNFe
 Namespace ClassesMisterChefNet
     Partial Public Class ClasseFuncoesGerais
 
-        ''' <summary>
-        ''' Win32 BlockInput: True blocks keyboard and mouse input, False releases it.
-        ''' </summary>
-        Public Declare Function KeyBloqueado Lib "user32.dll" Alias "BlockInput" (ByVal Blk As Boolean) As Boolean
 
         Public Function ProcuraCampos1(ByVal Campo1 As String, ByVal Conexao As String, ByVal Comando As String, ByVal TemWEB As Boolean) As Boolean
 

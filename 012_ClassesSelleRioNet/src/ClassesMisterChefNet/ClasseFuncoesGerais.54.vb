@@ -13,11 +13,6 @@ Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 
-    ''' <summary>
-    ''' Win32 BlockInput. Passing False releases keyboard and mouse input that an earlier call with
-    ''' True blocked.
-    ''' </summary>
-    Public Declare Function KeyBloqueado Lib "user32.dll" Alias "BlockInput" (ByVal Blk As Boolean) As Boolean
 
 #Region "Campos Retorno"
 

@@ -57,7 +57,7 @@ Partial Public Class ClasseFuncoesGerais
             qStr = qStr + "," + Util.Conversoes.Converters.crtTexto(MotivoDesperdicio)
             qStr = qStr + "," + Util.Conversoes.Converters.crtTexto(OperadorDesperdicio)
 
-            If (BancoDados.Util.DBUtil.QueryExecuteBD(StringConnR, qStr, Config.TemWEB, True)) Then
+            If (DBUtil.QueryExecuteBD(StringConnR, qStr, Config.TemWEB, True)) Then
                 Retorno = True
             Else
                 Retorno = False
@@ -336,7 +336,7 @@ PromoApenasPromo:
             ' guidVendaGravar defaults to Nothing and is passed through crtTextoNullo.
             qStr = qStr + "," & crtTextoNullo(guidVendaGravar)
 
-            If (BancoDados.Util.DBUtil.QueryExecuteBD(StringConnR, qStr, TemWEB, True)) Then
+            If (DBUtil.QueryExecuteBD(StringConnR, qStr, TemWEB, True)) Then
                 Retorno = True
             Else
                 Retorno = False
@@ -372,7 +372,7 @@ PromoApenasPromo:
             qStr += "," & C_boolCampo(CupomReenvio)
 
 
-            If (BancoDados.Util.DBUtil.QueryExecuteBD(StringConnR, qStr, TemWEB, True)) Then
+            If (DBUtil.QueryExecuteBD(StringConnR, qStr, TemWEB, True)) Then
                 Retorno = True
             Else
                 Retorno = False
@@ -438,7 +438,7 @@ CampoLiveRuning:
             qStr = qStr + "," & C_numCampo(NumeroCaixa)
             qStr = qStr + "," & C_dateCampo(DayCaixa)
             qStr = qStr + "," & C_numCampo(NumeroLoja)
-            If (BancoDados.Util.DBUtil.QueryExecuteBD(StringConexao, qStr, TemWEB, True)) Then
+            If (DBUtil.QueryExecuteBD(StringConexao, qStr, TemWEB, True)) Then
                 Retorno = True
             Else
                 Retorno = False
@@ -462,7 +462,7 @@ CampoLiveRuning:
 
 
             ' Both outcomes set True, so this returns False only when an exception is raised.
-            If (BancoDados.Util.DBUtil.QueryExecuteBD(StringConexao, "Execute Table_Live_Status " & C_boolCampo(expLive) & "," & C_hourCampo(DayHour), TemWEB, True)) Then
+            If (DBUtil.QueryExecuteBD(StringConexao, "Execute Table_Live_Status " & C_boolCampo(expLive) & "," & C_hourCampo(DayHour), TemWEB, True)) Then
                 Retorno = True
             Else
                 Retorno = True
@@ -492,7 +492,7 @@ TableLiveStatus:
             cmdSql += C_numCampo(CxNumero) & ","
             cmdSql += C_boolCampo(EmPro)
 
-            If (BancoDados.Util.DBUtil.QueryExecuteBD(StringConexao, cmdSql, TemWEB, True)) Then
+            If (DBUtil.QueryExecuteBD(StringConexao, cmdSql, TemWEB, True)) Then
                 Retorno = True
             Else
                 Retorno = False

@@ -83,8 +83,8 @@ Partial Public Class ClasseFuncoesGerais
 		If Not TabelaOlhoNoImposto Is Nothing AndAlso TabelaOlhoNoImposto.Rows.Count > 0 Then VersaoOlhoNoImposto = TabelaOlhoNoImposto.Rows(0).Item("Versao").ToString
 		Dim LatestVersaoOlhoNoImposto As String = "15.1.B"
 
-		If File.Exists("c:\ms\misterchefnet\OlhoNoImposto\VersaoOlhoNoImposto.txt") Then
-			LatestVersaoOlhoNoImposto = File.ReadAllText("c:\ms\misterchefnet\OlhoNoImposto\VersaoOlhoNoImposto.txt")
+		If IO.File.Exists("c:\ms\misterchefnet\OlhoNoImposto\VersaoOlhoNoImposto.txt") Then
+			LatestVersaoOlhoNoImposto = IO.File.ReadAllText("c:\ms\misterchefnet\OlhoNoImposto\VersaoOlhoNoImposto.txt")
 		End If
 
 		' Versions are compared as strings; with no table row the stored version counts as 1.1.A,
@@ -143,7 +143,7 @@ Partial Public Class ClasseFuncoesGerais
 			' return True.
 			vSql &= " WHERE [DadosNfeAtualizados] = 0 "
 
-			If Not (BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, vSql, False, True, False)) Then
+			If Not (DBUtil.QueryExecuteBD(Config.ConexaoDados, vSql, False, True, False)) Then
 				Return False
 			End If
 			Return True
@@ -164,7 +164,7 @@ Partial Public Class ClasseFuncoesGerais
 			' Rows with a null table number match mesa 0, and every row with that table is
 			' updated.
 			vSqlInsert &= " where Isnull([Mesa],0) = " & InteiroSql(mEsa)
-			If Not (BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, vSqlInsert, False, True, False)) Then Exit Sub
+			If Not (DBUtil.QueryExecuteBD(Config.ConexaoDados, vSqlInsert, False, True, False)) Then Exit Sub
 		Catch ex As Exception
 			cErro.GravaLogErro(ex, Me, "", True)
 		End Try

@@ -1,6 +1,5 @@
 Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
-    Public Aliquota As AliqECF()
 
     Private Sub LerConfiguracoesCompras( _
         ByVal ConexaoBD As String)

@@ -24,7 +24,6 @@ Partial Public Class ClasseFuncoesGerais
 
 #Region "Membros"
 
-    Public Property TerminalOffLine As Boolean
 
 #End Region
 
@@ -44,13 +43,13 @@ Partial Public Class ClasseFuncoesGerais
             ' For G-ECF, the active-ECF table is cleared and then filled again with today's date
             ' and this PC's name before the tool starts.
             If Config.Config_Perifericos_Modelo_ECF = "G-ECF" Then
-                BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, "DELETE FROM [G-ECF Ativo]", False, True, False)
-                BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, "Execute GECF_Ativo_Insert " & Util.Data.banco(Now.ToShortDateString(), True) & "," & Util.Texto.banco(Config.ConsultaNomePC(), 0, False), False, True, False)
+                DBUtil.QueryExecuteBD(Config.ConexaoDados, "DELETE FROM [G-ECF Ativo]", False, True, False)
+                DBUtil.QueryExecuteBD(Config.ConexaoDados, "Execute GECF_Ativo_Insert " & Util.Data.banco(Now.ToShortDateString(), True) & "," & Util.Texto.banco(Config.ConsultaNomePC(), 0, False), False, True, False)
             End If
 
             ' The path is relative to Environment.CurrentDirectory. If the tool is missing,
             ' nothing runs and no error is raised.
-            If File.Exists(Environment.CurrentDirectory & "\PafEcfRequisitoXLVII.exe") Then
+            If IO.File.Exists(Environment.CurrentDirectory & "\PafEcfRequisitoXLVII.exe") Then
                 processo = New Process()
                 processo.StartInfo = New ProcessStartInfo(Path.Combine(Environment.CurrentDirectory, "PafEcfRequisitoXLVII.exe"), argumentos)
                 processo.Start()
@@ -89,8 +88,8 @@ Partial Public Class ClasseFuncoesGerais
     ''' </summary>
     Public Shared Sub RestauraBackupArquivoIni()
         Try
-            If Not File.Exists("C:\ms\misterchefnet\misterchefnet.ini") AndAlso File.Exists("C:\Ms\Misterchefnet\Dados\Original\misterchefnet.bak") Then
-                File.Copy("C:\Ms\Misterchefnet\Dados\Original\misterchefnet.bak", "C:\ms\misterchefnet\misterchefnet.ini", True)
+            If Not IO.File.Exists("C:\ms\misterchefnet\misterchefnet.ini") AndAlso IO.File.Exists("C:\Ms\Misterchefnet\Dados\Original\misterchefnet.bak") Then
+                IO.File.Copy("C:\Ms\Misterchefnet\Dados\Original\misterchefnet.bak", "C:\ms\misterchefnet\misterchefnet.ini", True)
             End If
         Catch ex As Exception
             Dim erro As claErro
@@ -105,11 +104,11 @@ Partial Public Class ClasseFuncoesGerais
     ''' </summary>
     Public Shared Sub CriarBackupArquivoIni()
         Try
-            If File.Exists("C:\ms\misterchefnet\misterchefnet.ini") Then
-                If File.Exists("C:\Ms\Misterchefnet\Dados\Original\misterchefnet.bak") Then
-                    File.Delete("C:\Ms\Misterchefnet\Dados\Original\misterchefnet.bak")
+            If IO.File.Exists("C:\ms\misterchefnet\misterchefnet.ini") Then
+                If IO.File.Exists("C:\Ms\Misterchefnet\Dados\Original\misterchefnet.bak") Then
+                    IO.File.Delete("C:\Ms\Misterchefnet\Dados\Original\misterchefnet.bak")
                 End If
-                File.Copy("C:\ms\misterchefnet\misterchefnet.ini", "C:\Ms\Misterchefnet\Dados\Original\misterchefnet.bak", True)
+                IO.File.Copy("C:\ms\misterchefnet\misterchefnet.ini", "C:\Ms\Misterchefnet\Dados\Original\misterchefnet.bak", True)
             End If
         Catch ex As Exception
             Dim erro As claErro

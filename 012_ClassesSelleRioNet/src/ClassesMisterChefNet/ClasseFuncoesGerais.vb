@@ -2,12 +2,12 @@ Imports Util.Conversoes
 
 Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
+    Inherits Configuracoes.Config
 
     Public ComPrint As Boolean
     Public ConfigEnderecoFTP As String 'Armazena o endereço FTP
     Public ConfigUsuarioFTP As String 'Armazena o Usuario FTP
     Public ConfigPaswordFTP As String 'Armazena a senha FTP
-    Public ConfigLojaPadrao As String 'Armazena a Loja padrao
     Public Shared ConfigLoja As String 'Armazena loja 
     Public Retorno1 As String
     Public Retorno2 As String
@@ -22,14 +22,13 @@ Partial Public Class ClasseFuncoesGerais
     Public Endereco_Cidade As String
     Public Endereco_UF As String
     Public Endereco_TaxaEntrega As String
-    Public cErro As claErro
     Public QuantidadeMultilojas As Integer
 
     ' Permite executar as configurações de seguraças do sistema principal
     ' 0-10= Reservrado para caixa
     ' 11= lerconfiguracoes
     ' 12 = AcaoParametrizada
-    Public Shared UsarCPTO As ClasseSegurancaInterna
+    Public Shared UsarCPTO As New ClasseSegurancaInterna
 
     '****************************************
     '*                                      *
@@ -233,7 +232,7 @@ Partial Public Class ClasseFuncoesGerais
 
             ' On failure this returns before any settings group is read, but the license flags
             ' above are already set.
-            If Not (BancoDados.Util.DBUtil.QueryExecuteBD(conexaoBD, sql, False, True, False)) Then
+            If Not (DBUtil.QueryExecuteBD(conexaoBD, sql, False, True, False)) Then
                 ret = False
                 Return ret
             End If

@@ -35,7 +35,7 @@ Public Class claMisterChefINI
             ClasseFuncoesGerais.RestauraBackupArquivoIni()
 
             ' Windows paths are case-insensitive, so this is the same file as arqIni.
-            If File.Exists("C:\Ms\MisterChefNet\Misterchefnet.ini") = False Then
+            If IO.File.Exists("C:\Ms\MisterChefNet\Misterchefnet.ini") = False Then
                 'cria o arquivo misterchefnet.ini caso o mesmo não seja encontrado
                 misterConfig()
                 'modifica o arquivo misterchefnet.ini caso o mesmo tenha sido encontrado com o stigma de desativado
@@ -65,7 +65,7 @@ Public Class claMisterChefINI
 
             ' Checked again here because misterConfig is public and can be called without
             ' CriaMisterConfig.
-            If File.Exists(arqIni) = False Then
+            If IO.File.Exists(arqIni) = False Then
                 'cria o arquivo misterchefnet.ini caso o mesmo não seja encontrado
 
                 cUtil = New Util.ConfigFile

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Record A2: a date, a payment method, a document type code and an amount on one line.
 ''' </summary>

@@ -2,7 +2,7 @@ Imports ClassesSelleRioNet.Extensoes
 Imports ClassesSelleRioNet.Integracao.TEF
 Imports ClassesSelleRioNet.Integracao
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Public Class AuttarCommunicator
     Inherits TEFDiscadoCommunicator
 

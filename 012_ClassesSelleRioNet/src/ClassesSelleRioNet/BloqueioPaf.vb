@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Default value 0 means item 8 is blocked; SemBloqueio is 3.
 ''' </summary>

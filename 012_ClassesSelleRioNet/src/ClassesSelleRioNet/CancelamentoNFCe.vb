@@ -1,6 +1,6 @@
 Imports ClassesSelleRioNet.Configuracoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Plain cancellation data; no field is validated or required here.
 ''' </summary>

@@ -6,7 +6,7 @@ Imports Util
 Imports System.IO
 Imports System.Data.SqlClient
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 

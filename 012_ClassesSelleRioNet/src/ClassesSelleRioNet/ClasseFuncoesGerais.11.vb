@@ -5,7 +5,7 @@ Imports Util.Conversoes.Converters
 Imports ClassesSelleRioNet.Classes.Configuracoes
 Imports System.Runtime.InteropServices
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 
     Partial Public Class ClasseFuncoesGerais
 

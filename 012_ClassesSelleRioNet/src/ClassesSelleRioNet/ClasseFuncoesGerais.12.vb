@@ -2,11 +2,10 @@ Imports System.Management
 Imports System.IO
 Imports Util
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 
-    Public Property Normal As String
 
 
 

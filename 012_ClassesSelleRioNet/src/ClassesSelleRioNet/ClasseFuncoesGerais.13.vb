@@ -5,7 +5,7 @@ Imports System.Data.SqlClient
 Imports System.Management
 Imports System.DirectoryServices
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region "Constantes"

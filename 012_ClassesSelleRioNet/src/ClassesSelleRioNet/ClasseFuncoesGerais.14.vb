@@ -8,7 +8,7 @@ Imports System.ServiceProcess
 Imports Util
 Imports Util.Conversoes.Converters
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 
     Partial Public Class ClasseFuncoesGerais
         'para uso generico de retornos de campos

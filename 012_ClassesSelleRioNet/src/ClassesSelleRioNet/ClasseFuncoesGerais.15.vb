@@ -17,7 +17,7 @@ Imports ClassesSelleRioNet.Configuracoes
 
 #End Region
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 #Region "Declaração de Variaveis"
 #End Region

@@ -11,7 +11,7 @@ Imports ClassesSelleRioNet.Configuracoes
 Imports ClassesSelleRioNet.BancoDados.Util
 Imports Util.Conversoes.Converters
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     Function ValidaNumeroMC(ByVal Numero As String, ByVal Exibe As Boolean, ByVal TelaTP As String) As Boolean

@@ -1,7 +1,7 @@
 Imports ClassesSelleRioNet.BancoDados.Util
 Imports Util.Conversoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     Public Function TirarConsumacao(ByVal strConn As String, ByVal Cartao As String, ByVal Consumacao As Boolean) As Boolean

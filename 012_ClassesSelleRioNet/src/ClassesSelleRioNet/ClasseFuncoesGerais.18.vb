@@ -16,7 +16,7 @@ Imports System.IO.Compression
 Imports Util.Conversoes.Converters
 #End Region
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region "Variáveis"

@@ -23,7 +23,7 @@ Imports DevExpress.XtraGrid.Views.BandedGrid
 Imports System.Transactions
 Imports ClassesSelleRioNet.Configuracoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     ' Recebimentos

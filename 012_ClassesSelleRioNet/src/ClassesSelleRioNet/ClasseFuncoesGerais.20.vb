@@ -5,7 +5,7 @@ Imports System.Management
 Imports System.Security.Cryptography
 Imports ClassesSelleRioNet.Configuracoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     ''' <summary>
@@ -45,15 +45,15 @@ Partial Public Class ClasseFuncoesGerais
             ' Pulls the central values of the other columns into matching local rows, keyed on
             ' Código Cliente and Loja. This must come first, because the central rows are deleted
             ' next and only the local copy is reinserted.
-            If Not BancoDados.Util.DBUtil.QueryExecuteBD(StringConnL, "UPDATE [" & TableNameL & "] SET " & varStr & " FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[" & TableName & "] C INNER JOIN [" & TableNameL & "] L ON C.[Código Cliente] = L.[Código Cliente] AND C.[Loja] = L.[Loja]", False, tratarErro, Not tratarErro) Then Exit Function
+            If Not DBUtil.QueryExecuteBD(StringConnL, "UPDATE [" & TableNameL & "] SET " & varStr & " FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[" & TableName & "] C INNER JOIN [" & TableNameL & "] L ON C.[Código Cliente] = L.[Código Cliente] AND C.[Loja] = L.[Loja]", False, tratarErro, Not tratarErro) Then Exit Function
             ' Together with the INSERT below, this replaces the central rows, so a customer
             ' already on the server is not inserted twice.
-            If Not BancoDados.Util.DBUtil.QueryExecuteBD(StringConnR, "DELETE FROM [" & TableName & "] FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[" & TableName & "] C INNER JOIN [" & TableNameL & "] L ON C.[Código Cliente] = L.[Código Cliente] AND C.[Loja] = L.[Loja]", False, tratarErro, Not tratarErro) Then Exit Function
+            If Not DBUtil.QueryExecuteBD(StringConnR, "DELETE FROM [" & TableName & "] FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[" & TableName & "] C INNER JOIN [" & TableNameL & "] L ON C.[Código Cliente] = L.[Código Cliente] AND C.[Loja] = L.[Loja]", False, tratarErro, Not tratarErro) Then Exit Function
             ' Targets [Clientes Local] by name, not TableNameL.
-            If Not BancoDados.Util.DBUtil.QueryExecuteBD(StringConnL, "UPDATE [Clientes Local] SET [Novo] = 1", False, tratarErro, Not tratarErro) Then Exit Function
-            If Not BancoDados.Util.DBUtil.QueryExecuteBD(StringConnL, "INSERT INTO [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[" & TableName & "] (" & varstrInsert & ") SELECT " & varstrInsert & " FROM [" & Config.ServidorDadosLocal & "].[" & Config.BancoDadosLocal & "].dbo.[" & TableNameL & "]", False, tratarErro, Not tratarErro) Then Exit Function
+            If Not DBUtil.QueryExecuteBD(StringConnL, "UPDATE [Clientes Local] SET [Novo] = 1", False, tratarErro, Not tratarErro) Then Exit Function
+            If Not DBUtil.QueryExecuteBD(StringConnL, "INSERT INTO [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[" & TableName & "] (" & varstrInsert & ") SELECT " & varstrInsert & " FROM [" & Config.ServidorDadosLocal & "].[" & Config.BancoDadosLocal & "].dbo.[" & TableNameL & "]", False, tratarErro, Not tratarErro) Then Exit Function
             ' The local table is emptied only after the central INSERT succeeded.
-            If BancoDados.Util.DBUtil.QueryExecuteBD(StringConnL, "DELETE FROM [" & TableNameL & "]", False, tratarErro, Not tratarErro) Then importaClientes = True Else importaClientes = False
+            If DBUtil.QueryExecuteBD(StringConnL, "DELETE FROM [" & TableNameL & "]", False, tratarErro, Not tratarErro) Then importaClientes = True Else importaClientes = False
         Catch x As Exception
             ' With tratarErro False the exception goes to the caller; otherwise it is logged and
             ' shown, and the function returns False.
@@ -150,7 +150,7 @@ Partial Public Class ClasseFuncoesGerais
                 ' Return Nothing in a Boolean function returns False.
                 If Not TabelasCaixaInsertAC(ConnL, strInsertMDB, arqMDB, TableDestino, varstrInsert) Then Return Nothing
             Else
-                If Not BancoDados.Util.DBUtil.QueryExecuteBD(ConnL, strInsertMDB, False, True, False) Then Exit Function
+                If Not DBUtil.QueryExecuteBD(ConnL, strInsertMDB, False, True, False) Then Exit Function
             End If
 
             If EmACC Then
@@ -165,15 +165,15 @@ Partial Public Class ClasseFuncoesGerais
                     If (TableLocal = "Conciliação de Caixa Local") Then If QueryExecuteAC(ConnL, "UPDATE [" & TableLocal & "] SET [Conciliado] = 0", arqMDB) = False Then Exit Function
                 Else
                     If ((TableLocal = "Abertura Caixa") Or (TableLocal = "NF_REFERENCIADA") Or (TableLocal = "INVETARIO_SPED") Or (TableLocal = "TRANSPORTE") Or (TableLocal = "DEVOLUCAO") Or (TableLocal = "CUPOMREFERENCIADO") Or (TableLocal = "Livros Fiscais Local")) = False Then
-                        If Not BancoDados.Util.DBUtil.QueryExecuteBD(ConnL, "UPDATE [" & arqMDB & "]...[" & TableLocal & "] SET [Gravar em Moviment] = 1", False, True, False) Then Exit Function
+                        If Not DBUtil.QueryExecuteBD(ConnL, "UPDATE [" & arqMDB & "]...[" & TableLocal & "] SET [Gravar em Moviment] = 1", False, True, False) Then Exit Function
                     End If
                     ' Only this path resets Transferencia Estoques to 0. Under the "Novo" path it
                     ' stays 1.
                     If (TableLocal = "Transferencia Estoques") Then
-                        If Not BancoDados.Util.DBUtil.QueryExecuteBD(ConnL, "UPDATE [" & arqMDB & "]...[" & TableLocal & "] SET [Gravar em Moviment] = 0", False, True, False) Then Exit Function
+                        If Not DBUtil.QueryExecuteBD(ConnL, "UPDATE [" & arqMDB & "]...[" & TableLocal & "] SET [Gravar em Moviment] = 0", False, True, False) Then Exit Function
                     End If
-                    If (TableLocal = "Produto Local") Then If Not BancoDados.Util.DBUtil.QueryExecuteBD(ConnL, "UPDATE [" & arqMDB & "]...[" & TableLocal & "] SET [Baixa de Estoque] = 0", False, True, False) Then Exit Function
-                    If (TableLocal = "Conciliação de Caixa Local") Then If Not BancoDados.Util.DBUtil.QueryExecuteBD(ConnL, "UPDATE [" & arqMDB & "]...[" & TableLocal & "] SET [Conciliado] = 0", False, True, False) Then Exit Function
+                    If (TableLocal = "Produto Local") Then If Not DBUtil.QueryExecuteBD(ConnL, "UPDATE [" & arqMDB & "]...[" & TableLocal & "] SET [Baixa de Estoque] = 0", False, True, False) Then Exit Function
+                    If (TableLocal = "Conciliação de Caixa Local") Then If Not DBUtil.QueryExecuteBD(ConnL, "UPDATE [" & arqMDB & "]...[" & TableLocal & "] SET [Conciliado] = 0", False, True, False) Then Exit Function
                 End If
             End If
 

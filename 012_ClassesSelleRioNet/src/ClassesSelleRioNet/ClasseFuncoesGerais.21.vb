@@ -5,7 +5,7 @@ Imports Util.Conversoes
 Imports Util.Conversoes.Converters
 Imports ClassesSelleRioNet.BancoDados.Util
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     ''' <summary>

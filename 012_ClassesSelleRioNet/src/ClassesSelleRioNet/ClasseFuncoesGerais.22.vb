@@ -3,7 +3,7 @@ Imports System.Threading
 Imports System.Windows.Forms
 Imports Util.FileIO
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 

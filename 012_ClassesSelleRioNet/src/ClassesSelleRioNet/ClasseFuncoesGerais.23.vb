@@ -21,7 +21,7 @@ Imports System.Text.RegularExpressions
 Imports System.Management
 Imports System.Collections
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
     Partial Public Class ClasseFuncoesGerais
 
 #Region "Variaveis"

@@ -18,7 +18,7 @@ Imports ClassesSelleRioNet.BancoDados.UtilSQL
 Imports RenroNex.Helpers.BancoDados.Vendas
 
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 

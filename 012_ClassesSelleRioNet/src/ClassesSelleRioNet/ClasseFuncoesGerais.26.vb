@@ -6,7 +6,7 @@ Imports Util.FileIO
 Imports Util.String
 Imports Util.Conversoes.Converters
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
     ''' <summary>
     ''' Builds one cancellation slip for production point PTProducao from dtRows and writes it to
@@ -22,14 +22,14 @@ Partial Public Class ClasseFuncoesGerais
         Dim ii As Int32
         Try
             CabecalhoAtual = ""
-            CabecalhoAtual = MontaCabecalhoArquivoImpressao(ArquivoINI, PTProducao, Configuracoes.TerminalNumero)
+            CabecalhoAtual = MontaCabecalhoArquivoImpressao(ArquivoINI, PTProducao, Configuracoes.Config.TerminalNumero)
             ImpCorte = ""
-            ImpCorte = Configuracoes.LeDadoArquivoIni("IMPRESSORA " + PTProducao, "Corte", "0", ArquivoINI)
+            ImpCorte = Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA " + PTProducao, "Corte", "0", ArquivoINI)
             AuxText = ""
-            NameMaquinaImp = Configuracoes.ConsultaNomePC
-            AuxText = Configuracoes.LeDadoArquivoIni("IMPRESSORA " + PTProducao, "Maquina", Configuracoes.ConsultaNomePC, ArquivoINI)
+            NameMaquinaImp = Configuracoes.Config.ConsultaNomePC
+            AuxText = Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA " + PTProducao, "Maquina", Configuracoes.Config.ConsultaNomePC, ArquivoINI)
             SpoolFile = ControleImpressaoRetornaNumero(NameMaquinaImp)
-            CabecalhoAtual = MontaCabecalhoArquivoImpressao(ArquivoINI, PTProducao, Configuracoes.TerminalNumero)
+            CabecalhoAtual = MontaCabecalhoArquivoImpressao(ArquivoINI, PTProducao, Configuracoes.Config.TerminalNumero)
             If CabecalhoAtual = "" Then
                 ' An INI file whose name does not contain Sellerionet.ini fails silently; only that
                 ' file shows a message box. Exit Function then returns False, because the function
@@ -44,23 +44,23 @@ Partial Public Class ClasseFuncoesGerais
                 Try
                     ' A failure while loading the print font is ignored. The slip is still built
                     ' with the current Normal and Expandido values.
-                    CarregaFonteImpressao(Conn, PTProducao, ArquivoINI, Configuracoes.TerminalNumero)
+                    CarregaFonteImpressao(Conn, PTProducao, ArquivoINI, Configuracoes.Config.TerminalNumero)
                 Catch ex As Exception
 
                 End Try
             End If
-            ImpCorte = Configuracoes.LeDadoArquivoIni("IMPRESSORA " + PTProducao, "Corte", "0", ArquivoINI)
+            ImpCorte = Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA " + PTProducao, "Corte", "0", ArquivoINI)
             ' The cut sequence is looked up only when Corte is 1. The lookup uses the printer's
             ' Modelo setting, with MECAF 402 as the default, and ProcuraCampos1 leaves the result
             ' in Retorno1. If the lookup fails, nothing is written.
             If ImpCorte = "1" Then
-                If ProcuraCampos1("Corte Parcial", Conn, "ImpressoraCaracteres " + crtTexto(Configuracoes.LeDadoArquivoIni("IMPRESSORA " + PTProducao, "Modelo", "MECAF 402", ArquivoINI)), False) Then
+                If ProcuraCampos1("Corte Parcial", Conn, "ImpressoraCaracteres " + crtTexto(Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA " + PTProducao, "Modelo", "MECAF 402", ArquivoINI)), False) Then
                     mCorte = Retorno1
                 Else
                     If InStr(UCase(ArquivoINI), UCase("Sellerionet.ini")) = 0 Then
                         Return False
                     Else
-                        MsgBox("Erro ao carregar o caracter de corte !", MsgBoxStyle.Critical, Configuracoes.paf_nome)
+                        MsgBox("Erro ao carregar o caracter de corte !", MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
                         Exit Function
                     End If
                 End If
@@ -111,22 +111,22 @@ Partial Public Class ClasseFuncoesGerais
 
 
             CabecalhoAtual = CabecalhoAtual + Normal + "==============================Ctrl+A====" & vbNewLine
-            CabecalhoAtual = CabecalhoAtual + "997" + Configuracoes.LeDadoArquivoIni("IMPRESSORA " + PTProducao, "Avanco", "8", ArquivoINI) & vbNewLine ' n	Reserved for sequence control character to skip n lines. n > 0 & n < 256.
+            CabecalhoAtual = CabecalhoAtual + "997" + Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA " + PTProducao, "Avanco", "8", ArquivoINI) & vbNewLine ' n	Reserved for sequence control character to skip n lines. n > 0 & n < 256.
             If ImpCorte = "1" Then
                 CabecalhoAtual = CabecalhoAtual + "998" + mCorte + vbNewLine 'Reserved for sequence control character to paper cut. Configuracao  de tipo e char de Corte esta em IMPRESSORA_CARACTERES.
             End If
             ' 999 is always the last line and has no trailing newline. The 997 and 998 lines
             ' before it carry the paper feed and the optional cut.
             CabecalhoAtual = CabecalhoAtual + "999"
-            NameMaquinaImp = Configuracoes.ConsultaNomePC
-            AuxText = Configuracoes.LeDadoArquivoIni("IMPRESSORA " + PTProducao, "Maquina", Configuracoes.ConsultaNomePC, ArquivoINI)
+            NameMaquinaImp = Configuracoes.Config.ConsultaNomePC
+            AuxText = Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA " + PTProducao, "Maquina", Configuracoes.Config.ConsultaNomePC, ArquivoINI)
             SpoolFile = ControleImpressaoRetornaNumero(NameMaquinaImp)
 
             ' Only the configured Maquina name is trimmed and upper-cased before it is compared
             ' with the local PC name. A match writes to the local spool folder; anything else goes
             ' to the Spool share on that machine. The file name is always the local PC name plus
             ' the control number: PC CAIXA1 and number 15 give CAIXA115.txt.
-            If Trim(UCase(AuxText)) = Configuracoes.ConsultaNomePC Then
+            If Trim(UCase(AuxText)) = Configuracoes.Config.ConsultaNomePC Then
                 SpoolFile = "C:\Ms\Spool\" + NameMaquinaImp + SpoolFile + ".txt"
             Else
                 SpoolFile = "\\" + AuxText + "\Spool\" + NameMaquinaImp + SpoolFile + ".txt"
@@ -137,7 +137,7 @@ Partial Public Class ClasseFuncoesGerais
                 If InStr(UCase(ArquivoINI), UCase("Sellerionet.ini")) = 0 Then
                     Return False
                 Else
-                    MsgBox("Erro ao tentar imprimir no computador: " + AuxText & Chr(13) & MENSAGEM_ERRO, MsgBoxStyle.Critical, Configuracoes.paf_nome)
+                    MsgBox("Erro ao tentar imprimir no computador: " + AuxText & Chr(13) & MENSAGEM_ERRO, MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
                     Exit Function
                 End If
             End If
@@ -173,7 +173,7 @@ Partial Public Class ClasseFuncoesGerais
             Dim n_i As Integer = 0
             If OpTela = "Balcão" Or OpTela = "Balcão Touch" Then
                 If DsRecebidos.Tables(0).Rows.Count > 0 Then
-                    If MsgBox("Imprimir o cancelamento do produto no ponto de produção ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Configuracoes.paf_nome) = MsgBoxResult.Yes Then
+                    If MsgBox("Imprimir o cancelamento do produto no ponto de produção ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Configuracoes.Config.paf_nome) = MsgBoxResult.Yes Then
                         Dim _PTProducao As String
                         For n_i = 0 To DsRecebidos.Tables(0).Rows.Count - 1
 
@@ -185,10 +185,10 @@ Partial Public Class ClasseFuncoesGerais
                                 CabecalhoAtual = ""
                                 CabecalhoAtual = MontaCabecalhoArquivoImpressao(ArquivoIni, _PTProducao, Terminal)
                                 ImpCorte = ""
-                                ImpCorte = Configuracoes.LeDadoArquivoIni("IMPRESSORA " + _PTProducao, "Corte", "0", ArquivoIni)
+                                ImpCorte = Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA " + _PTProducao, "Corte", "0", ArquivoIni)
                                 AuxText = ""
-                                NameMaquinaImp = Configuracoes.ConsultaNomePC
-                                AuxText = Configuracoes.LeDadoArquivoIni("IMPRESSORA " + _PTProducao, "Maquina", Configuracoes.ConsultaNomePC, ArquivoIni)
+                                NameMaquinaImp = Configuracoes.Config.ConsultaNomePC
+                                AuxText = Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA " + _PTProducao, "Maquina", Configuracoes.Config.ConsultaNomePC, ArquivoIni)
                                 SpoolFile = ControleImpressaoRetornaNumero(NameMaquinaImp)
                                 CabecalhoAtual = MontaCabecalhoArquivoImpressao(ArquivoIni, _PTProducao, Terminal)
                                 ' An error at any production point ends the loop at once, so later
@@ -208,15 +208,15 @@ Partial Public Class ClasseFuncoesGerais
 
                                     End Try
                                 End If
-                                ImpCorte = Configuracoes.LeDadoArquivoIni("IMPRESSORA " + _PTProducao, "Corte", "0", ArquivoIni)
+                                ImpCorte = Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA " + _PTProducao, "Corte", "0", ArquivoIni)
                                 If ImpCorte = "1" Then
-                                    If ProcuraCampos1("Corte Parcial", Conexao, "ImpressoraCaracteres " + crtTexto(Configuracoes.LeDadoArquivoIni("IMPRESSORA " + _PTProducao, "Modelo", "MECAF 402", ArquivoIni)), False) Then
+                                    If ProcuraCampos1("Corte Parcial", Conexao, "ImpressoraCaracteres " + crtTexto(Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA " + _PTProducao, "Modelo", "MECAF 402", ArquivoIni)), False) Then
                                         mCorte = Retorno1
                                     Else
                                         If InStr(UCase(ArquivoIni), UCase("Sellerionet.ini")) = 0 Then
                                             Return False
                                         Else
-                                            MsgBox("Erro ao carregar o caracter de corte !", MsgBoxStyle.Critical, Configuracoes.paf_nome)
+                                            MsgBox("Erro ao carregar o caracter de corte !", MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
                                             Return Ret
                                         End If
                                     End If
@@ -257,16 +257,16 @@ Partial Public Class ClasseFuncoesGerais
                                     End If
                                 Next
                                 CabecalhoAtual = CabecalhoAtual + Normal + "==============================Ctrl+A====" & vbNewLine
-                                CabecalhoAtual = CabecalhoAtual + "997" + Configuracoes.LeDadoArquivoIni("IMPRESSORA " + _PTProducao, "Avanco", "8", ArquivoIni) & vbNewLine ' n	Reserved for sequence control character to skip n lines. n > 0 & n < 256.
+                                CabecalhoAtual = CabecalhoAtual + "997" + Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA " + _PTProducao, "Avanco", "8", ArquivoIni) & vbNewLine ' n	Reserved for sequence control character to skip n lines. n > 0 & n < 256.
                                 If ImpCorte = "1" Then
                                     CabecalhoAtual = CabecalhoAtual + "998" + mCorte & vbNewLine 'Reserved for sequence control character to paper cut. Configuracao  de tipo e char de Corte esta em IMPRESSORA_CARACTERES.
                                 End If
                                 CabecalhoAtual = CabecalhoAtual + "999"
-                                NameMaquinaImp = Configuracoes.ConsultaNomePC
-                                AuxText = Configuracoes.LeDadoArquivoIni("IMPRESSORA " + _PTProducao, "Maquina", Configuracoes.ConsultaNomePC, ArquivoIni)
+                                NameMaquinaImp = Configuracoes.Config.ConsultaNomePC
+                                AuxText = Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA " + _PTProducao, "Maquina", Configuracoes.Config.ConsultaNomePC, ArquivoIni)
                                 SpoolFile = ControleImpressaoRetornaNumero(NameMaquinaImp)
 
-                                If Trim(UCase(AuxText)) = Configuracoes.ConsultaNomePC Then
+                                If Trim(UCase(AuxText)) = Configuracoes.Config.ConsultaNomePC Then
                                     SpoolFile = "C:\Ms\Spool\" + NameMaquinaImp + SpoolFile + ".txt"
                                 Else
                                     SpoolFile = "\\" + AuxText + "\Spool\" + NameMaquinaImp + SpoolFile + ".txt"
@@ -282,7 +282,7 @@ Partial Public Class ClasseFuncoesGerais
                                         If InStr(UCase(ArquivoIni), UCase("Sellerionet.ini")) = 0 Then
                                             Return False
                                         Else
-                                            MsgBox("Erro ao tentar imprimir no computador: " + AuxText & Chr(13) & MENSAGEM_ERRO, MsgBoxStyle.Critical, Configuracoes.paf_nome)
+                                            MsgBox("Erro ao tentar imprimir no computador: " + AuxText & Chr(13) & MENSAGEM_ERRO, MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
                                             Return Ret
                                         End If
                                     End If

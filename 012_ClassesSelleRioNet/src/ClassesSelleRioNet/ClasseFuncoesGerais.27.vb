@@ -11,7 +11,7 @@ Imports System.Data.SqlClient
 Imports System.Web.Extensions
 Imports Util.Conversoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region "FUNÇÕES CLIENTES"
@@ -22,7 +22,7 @@ Partial Public Class ClasseFuncoesGerais
             Dim sStr As String = "Execute Entrega_Muda_Mesa "
             sStr = sStr & Converters.C_numCampo(Cupom, False)
             sStr = sStr & "," & Converters.C_numCampo(NumeroMesa, False)
-            If BancoDados.Util.DBUtil.QueryExecuteBD(StringConnR, sStr, TemWEB, True, False) Then
+            If DBUtil.QueryExecuteBD(StringConnR, sStr, TemWEB, True, False) Then
                 CupomDeliveryUpdate = True
             Else
                 CupomDeliveryUpdate = False
@@ -115,12 +115,12 @@ Partial Public Class ClasseFuncoesGerais
                         Exit Function
                     End If
 
-                    If BancoDados.Util.DBUtil.QueryExecuteBD(StringConexao, "UPDATE [Movimentação] SET [Mesa] = " & Converters.C_numCampo(NumeroDestino, False) & " WHERE [Mesa] = " & Converters.C_numCampo(NumeroOrigem, False), False, True, False) = False Then
+                    If DBUtil.QueryExecuteBD(StringConexao, "UPDATE [Movimentação] SET [Mesa] = " & Converters.C_numCampo(NumeroDestino, False) & " WHERE [Mesa] = " & Converters.C_numCampo(NumeroOrigem, False), False, True, False) = False Then
                         EntregaVerificaF8 = False
                         Exit Function
                     End If
 
-                    If BancoDados.Util.DBUtil.QueryExecuteBD(StringConexao, "UPDATE [Vendas Especiais] SET [Mesa] = " & Converters.C_numCampo(NumeroDestino, False) & " WHERE [Mesa] = " & Converters.C_numCampo(NumeroOrigem, False), False, True, False) Then
+                    If DBUtil.QueryExecuteBD(StringConexao, "UPDATE [Vendas Especiais] SET [Mesa] = " & Converters.C_numCampo(NumeroDestino, False) & " WHERE [Mesa] = " & Converters.C_numCampo(NumeroOrigem, False), False, True, False) Then
                         EntregaVerificaF8 = True
                         Exit Function
                     Else

@@ -9,14 +9,14 @@ Imports ClassesSelleRioNet.Configuracoes.Outros
 Imports System.Management
 Imports ClassesSelleRioNet.BancoDados.Util
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
     Partial Public Class ClasseFuncoesGerais
 
 
         ''' <summary>
         ''' Insere um novo cliente na base de dados retornando true se OK
         ''' </summary>
-        Public Function ClienteInsert(ByVal strConn As String, ByVal TemWEB As Boolean, ByVal Nome As String, ByVal Operador As String, ByVal Endereco As String,
+        Public Overloads Function ClienteInsert(ByVal strConn As String, ByVal TemWEB As Boolean, ByVal Nome As String, ByVal Operador As String, ByVal Endereco As String,
                                       ByVal Bairro As String, ByVal Cidade As String, ByVal Estado As String, ByVal CEP As String, ByVal DDD As String,
                                       ByVal Telefone As String, ByVal Fax As String, ByVal Email As String, ByVal RG As String, ByVal CPF As String,
                                       ByVal CartaoCredito As String, ByVal NoCartaoCredito As String, ByVal ChequeSemFundo As Boolean, ByVal DataNascimento As String,

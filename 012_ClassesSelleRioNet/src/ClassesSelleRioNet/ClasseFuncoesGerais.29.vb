@@ -6,7 +6,7 @@ Imports System.Math
 Imports System.Runtime.InteropServices
 Imports Util.Conversoes.Converters
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
     Public Function RepetePedidoAnterior(ByVal stringConexao As String, ByVal dtCaixa As String, ByVal cupom As String, ByVal cliente As String, ByVal mesa As String, ByVal entregaObservacao As String, ByVal taxa As String, ByVal nome As String, ByVal telefone As String, ByVal terminal As String, ByVal contadorAtual As String, ByVal configDiaECF As String, ByVal capturado As Boolean, ByVal configHappy As Boolean, ByVal configDezPorCentro As Boolean, ByVal operador As String, ByVal loja As String) As Boolean
         Dim ds As DataSet

@@ -8,7 +8,7 @@ Imports ECF.Bematech
 Imports System.Drawing.Printing
 Imports ClassesSelleRioNet.Configuracoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     ''' <summary>

@@ -14,7 +14,7 @@ Imports ClassesSelleRioNet.Configuracoes
 Imports ClassesSelleRioNet.CupomNaoFiscalEntrada
 Imports System.Web
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region "Funções de Consultas(Bancos de Dados)"

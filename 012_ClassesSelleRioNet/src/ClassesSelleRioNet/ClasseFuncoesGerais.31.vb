@@ -9,7 +9,7 @@ Imports Util.FileIO
 Imports Util.Conversoes.Converters
 
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 

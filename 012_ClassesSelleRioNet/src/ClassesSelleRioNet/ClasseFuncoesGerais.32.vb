@@ -4,7 +4,7 @@ Imports ClassesSelleRioNet.Configuracoes
 Imports Util
 Imports Util.Conversoes.Converters
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 

@@ -25,7 +25,7 @@ Imports ClassesSelleRioNet.Configuracoes
 Imports SelleRioNetIntegracaoSocioTorcedorModels
 
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region "Integracao Digitot"

@@ -4,7 +4,7 @@ Imports Util.Conversoes
 Imports Util.Conversoes.Converters
 Imports ClassesSelleRioNet.Configuracoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     Public Function ConverteEmHora(ByVal Texto As Integer) As String
@@ -371,7 +371,7 @@ Partial Public Class ClasseFuncoesGerais
         ValidaCorporation = False
         Try
             ' Returns True even when ConfigCorporartion fails, because its result is ignored.
-            If Not File.Exists("C:\Ms\SelleRioNet\Corporation.ini") Then
+            If Not IO.File.Exists("C:\Ms\SelleRioNet\Corporation.ini") Then
                 ConfigCorporartion()
             End If
             ValidaCorporation = True
@@ -387,7 +387,7 @@ Partial Public Class ClasseFuncoesGerais
             Path = "C:\Ms\Sellerionet\Corporation.ini"
 
             ' An existing file is never overwritten, so values already edited in it are kept.
-            If Not File.Exists(Path) Then
+            If Not IO.File.Exists(Path) Then
 
                 ' The empty file is created first, and each key is then written into it by
                 ' section.

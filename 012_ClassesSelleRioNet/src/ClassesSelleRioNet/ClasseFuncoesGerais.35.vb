@@ -2,7 +2,7 @@ Imports ClassesSelleRioNet.Configuracoes
 Imports Util
 Imports Util.Conversoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region "EMISSOR DE CUPONS FISCAIS NAO ESTENDIDO"

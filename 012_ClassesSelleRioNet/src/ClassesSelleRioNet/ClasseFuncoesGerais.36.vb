@@ -7,7 +7,7 @@ Imports ICSharpCode.SharpZipLib.Zip
 Imports ClassesSelleRioNet.Pdv
 Imports ClassesSelleRioNet.BancoDados.Util
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 

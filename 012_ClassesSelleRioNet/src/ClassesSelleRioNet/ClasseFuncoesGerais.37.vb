@@ -4,7 +4,7 @@ Imports ClassesSelleRioNet.BancoDados
 Imports Util.Conversoes
 Imports ClassesSelleRioNet.BancoDados.Util
 Imports Util.OperacoesStrings
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     Function OperacaoCEDelete(ByVal StringConexao As String, _

@@ -11,7 +11,7 @@ Imports RalreTix.Models
 Imports EmissorEletronico
 Imports ClassesSelleRioNet.Configuracoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region "SPDNFE"

@@ -11,7 +11,7 @@ Imports DevExpress.Data
 Imports System.Data.Common
 Imports System.Transactions
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
     Partial Public Class ClasseFuncoesGerais
 
 

@@ -5,7 +5,7 @@ Imports ClassesSelleRioNet.BancoDados.Util
 Imports ClassesSelleRioNet.Configuracoes
 Imports ClassesSelleRioNet.MensagensComunicacao
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 	''' <summary>
 	''' Issues the invoice for the rows Comando returns. With nfe_Emite it emits an electronic note

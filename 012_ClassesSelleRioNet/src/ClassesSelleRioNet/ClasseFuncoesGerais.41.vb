@@ -20,7 +20,7 @@ Imports Util.Conversoes
 Imports System.Security.AccessControl
 Imports System.Security.Principal
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
     Partial Public Class ClasseFuncoesGerais
 
 

@@ -9,7 +9,7 @@ Imports RenroNex.Modelo
 Imports System.ComponentModel.DataAnnotations
 Imports System.Data.SqlClient
 Imports System.Math
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 

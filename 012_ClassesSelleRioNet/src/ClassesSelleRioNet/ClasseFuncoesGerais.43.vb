@@ -20,7 +20,7 @@ Imports Util.Conversoes.Converters
 
 #End Region
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     Public Function GravaBancoGECF(ByVal Conexao As String, ByVal TemWEB As Boolean, ByVal NumeroCodigo As String, ByVal DayHour As String, ByVal Servidor As String, _

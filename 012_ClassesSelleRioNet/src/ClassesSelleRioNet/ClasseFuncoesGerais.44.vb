@@ -4,7 +4,7 @@ Imports Util.Formulario
 Imports ClassesSelleRioNet.BancoDados.Util.DBUtil
 Imports ClassesSelleRioNet.Configuracoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     Public Function CompraEditaPedido(ByVal Conexao As String, ByVal Web As Boolean, ByVal Pedido As String, _

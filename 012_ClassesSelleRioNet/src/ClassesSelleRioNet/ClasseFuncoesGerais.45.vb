@@ -14,7 +14,7 @@ Imports Util.Conversoes.Converters
 Imports ClassesSelleRioNet.BancoDados.Util
 Imports FTPFlexivel
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 
 Partial Public Class ClasseFuncoesGerais
 
@@ -22,7 +22,7 @@ Partial Public Class ClasseFuncoesGerais
 #Region "Routines"
     Public Function rodandoHorarioVerao()
         Try
-            If File.Exists("C:\Ms\Sellerionet\Uteis\HorarioDeVerao.exe") Then
+            If IO.File.Exists("C:\Ms\Sellerionet\Uteis\HorarioDeVerao.exe") Then
                 ' The helper runs hidden and this call does not wait for it to exit. Any exception
                 ' is logged with the flag True, whereas the service starters below pass False.
                 Dim A As Integer = Shell("C:\Ms\Sellerionet\Uteis\HorarioDeVerao.exe", AppWinStyle.Hide)
@@ -36,7 +36,7 @@ Partial Public Class ClasseFuncoesGerais
     Public Function rodandoNFCe()
         Try
 
-            If File.Exists(Environment.SystemDirectory + "\w32tm.exe") Then
+            If IO.File.Exists(Environment.SystemDirectory + "\w32tm.exe") Then
 
                 ' Retorno1 is read only when CampoOptional returns True, because AndAlso
                 ' short-circuits. With the setting off or absent, no resync is started.
@@ -59,7 +59,7 @@ Partial Public Class ClasseFuncoesGerais
 
             ' The manager starts only when no running process name begins with "fiscalmanager" in
             ' any case, which keeps a second instance from being launched.
-            If File.Exists("C:\NFCE\app\fiscalManager.exe") AndAlso Not Process.GetProcesses.Any(Function(ProcessR) ProcessR.ProcessName.ToLower.StartsWith("fiscalmanager")) Then
+            If IO.File.Exists("C:\NFCE\app\fiscalManager.exe") AndAlso Not Process.GetProcesses.Any(Function(ProcessR) ProcessR.ProcessName.ToLower.StartsWith("fiscalmanager")) Then
                 Dim startinfoalterpc As ProcessStartInfo = New ProcessStartInfo()
                 startinfoalterpc.WorkingDirectory = "C:\NFCE\app\"
                 startinfoalterpc.FileName = "fiscalManager.exe"

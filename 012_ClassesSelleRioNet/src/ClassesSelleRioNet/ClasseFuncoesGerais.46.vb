@@ -12,18 +12,10 @@ Imports ClassesSelleRioNet.BancoDados.Util
 Imports ClassesSelleRioNet.Configuracoes
 Imports Util.Texto, Util.Conversoes.Converters
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
-    ''' <summary>
-    ''' Win32 BlockInput. True blocks keyboard and mouse input, and False releases it.
-    ''' </summary>
-    Public Declare Function KeyBloqueado Lib "user32.dll" Alias "BlockInput" (ByVal Blk As Boolean) As Boolean
 
 #Region "Classe ECF"
-    ''' <summary>
-    ''' Text of the open sales screen. ChecaSetor takes its first word as the sector name.
-    ''' </summary>
-    Public Property FrmVenda As String
 
 #End Region
 

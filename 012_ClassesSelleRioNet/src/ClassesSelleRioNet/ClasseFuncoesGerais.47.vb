@@ -7,7 +7,7 @@ Imports Util.Conversoes
 Imports Util.Validacoes
 Imports IntegracaoSocioTorcedor
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     Public Function ColocaECFemPAF(ByVal NumeroECF As String, ByVal SerieECF As String, ByVal CaixaNumero As String, ByVal ModeloECF As String, ByVal MarcaECF As String, ByVal TipoFisicoEcf As String, ByVal VersaoSBEcf As String, ByVal DataHoraSWBasico As String) As Boolean

@@ -15,7 +15,7 @@ Imports RalreTix
 Imports System.Management
 Imports Util
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 
 
 Partial Public Class ClasseFuncoesGerais

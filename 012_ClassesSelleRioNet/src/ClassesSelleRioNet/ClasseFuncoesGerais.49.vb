@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports Bematech.TerminalService
 Imports System.Web.Script.Serialization
 Imports ClassesSelleRioNet.Configuracoes
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region "Campo Optional"

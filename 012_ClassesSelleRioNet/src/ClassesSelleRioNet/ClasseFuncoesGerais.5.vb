@@ -6,7 +6,7 @@ Imports System.Math
 Imports System.Transactions
 Imports SegurancaSelleRio
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region "classes"

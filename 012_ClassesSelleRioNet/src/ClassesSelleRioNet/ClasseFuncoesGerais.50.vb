@@ -11,7 +11,7 @@ Imports System.Net
 Imports System.Net.Mime.MediaTypeNames
 Imports System.Xml.Serialization
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 	''' <summary>

@@ -17,13 +17,8 @@ Imports SelleRioNet.SERV
 Imports ElroTor
 Imports System.Transactions
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
-
-    ''' <summary>
-    ''' BlockInput affects keyboard and mouse input for the whole system, not just this application.
-    ''' </summary>
-    Public Declare Function KeyBloqueado Lib "user32.dll" Alias "BlockInput" (ByVal Blk As Boolean) As Boolean
 
     ''' <summary>
     ''' Returns True whenever the query runs without an exception, even if no row comes back. A

@@ -5,7 +5,7 @@ Imports ClassesSelleRioNet.BancoDados.Util.DBUtil
 Imports ClassesSelleRioNet.Configuracoes.Config
 Imports Util.Conversoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     ''' <summary>

@@ -11,7 +11,7 @@ Imports System.Web.Script.Serialization
 Imports ClassesSelleRioNet.SocioTorcedor
 Imports SocketSmartPOS
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region "Propriedades"
@@ -178,7 +178,7 @@ Partial Public Class ClasseFuncoesGerais
 
                         ' Returning here leaves the result False. Rows written for earlier
                         ' components and sub-levels stay in the table.
-                        If Not BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoMDB, Nom1, False, True, False) Then Exit Function
+                        If Not DBUtil.QueryExecuteBD(Config.ConexaoMDB, Nom1, False, True, False) Then Exit Function
 
                     Else
 

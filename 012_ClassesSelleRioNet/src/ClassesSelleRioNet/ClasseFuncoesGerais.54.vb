@@ -20,7 +20,7 @@ Imports ClassesSelleRioNet.Statics
 Imports ClassesSelleRioNet.ReceitaFederal
 Imports ClassesSelleRioNet
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 
 
 Partial Public Class ClasseFuncoesGerais
@@ -266,7 +266,7 @@ Partial Public Class ClasseFuncoesGerais
             End If
 
             ' A failed insert or an exception leaves the default False as the result.
-            If BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, SQLI, web) Then
+            If DBUtil.QueryExecuteBD(Config.ConexaoDados, SQLI, web) Then
                 Return True
             End If
 

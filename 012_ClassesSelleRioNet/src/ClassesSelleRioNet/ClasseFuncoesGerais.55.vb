@@ -9,7 +9,7 @@ Imports ClassesSelleRioNet.Modules.Estoque
 Imports Compartilhados.Configuracoes
 Imports ClassesSelleRioNet.Modules.Estoque.Utils
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region " Variáveis "

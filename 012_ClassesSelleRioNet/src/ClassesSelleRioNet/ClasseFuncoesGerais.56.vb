@@ -10,7 +10,7 @@ Imports ClassesSelleRioNet.classeEntradaProduto
 Imports System.Data.OleDb
 Imports Classessellerionet.ElroTor
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     ''' <summary>

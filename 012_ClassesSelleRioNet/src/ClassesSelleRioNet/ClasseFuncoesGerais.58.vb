@@ -3,7 +3,7 @@ Imports ClassesSelleRioNet.BancoDados.Util
 Imports ClassesSelleRioNet.BancoDados.Aplicacao
 Imports Util.Conversoes.Converters
 Imports System.IO
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 

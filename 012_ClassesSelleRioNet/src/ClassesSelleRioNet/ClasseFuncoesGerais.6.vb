@@ -4,7 +4,7 @@ Imports System.Management
 Imports Util.Conversoes
 Imports System.Web.Script.Serialization
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region "Configuração do Sistema"

@@ -18,7 +18,7 @@ Imports System.Transactions
 Imports SelleRioFiscal.HUB.BLL
 Imports SelleRioFiscal.HUB.BLL.Entidades
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 
@@ -83,7 +83,7 @@ Partial Public Class ClasseFuncoesGerais
                 ' The filter is the sale GUID alone, so each qualifying item sets the same rows,
                 ' and with several items the last one processed is what remains.
                 sql.AppendFormat("WHERE [GuidVenda] = {0} ", crtTextoNullo(guidVendaGravar))
-                BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, sql.ToString, False, True, False)
+                DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, sql.ToString, False, True, False)
                 ' Stays False when no row qualifies, so True means at least one update was sent.
                 AtualizaRateioComissao = True
             Next
@@ -140,7 +140,7 @@ Partial Public Class ClasseFuncoesGerais
         varTextoSql += String.Format("{0},", crtNumero(coo))
         varTextoSql += String.Format("{0},", crtNumero(Config.CupomPgto))
         varTextoSql += String.Format("{0})", crtTextoNullo(chaveCFe))
-        BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, varTextoSql.ToString, False, True, False)
+        DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, varTextoSql.ToString, False, True, False)
         Return True
     End Function
 

@@ -8,7 +8,7 @@ Imports ClassesSelleRioNet.Configuracoes
 Imports ClassesSelleRioNet.Classes
 Imports Util.Conversoes.Converters
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region "Sub/Funcao"

@@ -8,7 +8,7 @@ Imports RalreTix.Models
 Imports System.Transactions
 Imports ICSharpCode.SharpZipLib.Zip
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     ''' <summary>

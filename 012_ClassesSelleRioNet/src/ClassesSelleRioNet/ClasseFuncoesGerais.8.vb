@@ -4,7 +4,7 @@ Imports ICSharpCode.SharpZipLib
 Imports System.Net.Mail
 Imports Util.Conversoes
 Imports ClassesSelleRioNet.Configuracoes
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 #Region "Carregamento de Configurações Padrão"

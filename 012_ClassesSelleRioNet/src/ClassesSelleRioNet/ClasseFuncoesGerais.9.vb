@@ -34,7 +34,7 @@ Imports ClasseIntegraToPay
 Imports System.Drawing.Text
 Imports ClassesSelleRioNet.Impressoras
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     '###############################################################################################

@@ -2,7 +2,7 @@ Imports ClassesSelleRioNet.Configuracoes
 Imports Util.Conversoes
 Imports FTPFlexivel
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 

@@ -11,15 +11,11 @@ Imports System.Globalization
 Imports ClassesSelleRioNet.BD
 Imports ClassesSelleRioNet.Configuracoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 
 
 Partial Public Class ClasseFuncoesGerais
 
-    ''' <summary>
-    ''' Shared, so all instances use the same security helper.
-    ''' </summary>
-    Public Shared UsarCPTO As New ClasseSegurancaInterna
 
 #Region "Declaração de variáveis"
     Public gValorRepique As Decimal = 0
@@ -29,27 +25,9 @@ Partial Public Class ClasseFuncoesGerais
     Public nfe_Emite As Boolean = False
 
     ' variaveis para gravar a NFe
-    Private BC_ICMS As Double = 0
-    Private Total_ICMS As Double = 0
-    Private BC_ICMS_Subs As Double = 0
-    Private Total_ICMS_Subs As Double = 0
-    Private Total_Prod As Double = 0
-    Private Total_Frete As Double = 0
-    Private Total_Seguro As Double = 0
-    Private Total_Desconto As Double = 0
-    Private Total_Servico As Double = 0
-    Private Total_II As Double = 0
     Private Total_ISSQN As Double = 0
-    Private Totao_IPI As Double = 0
-    Private Total_PIS As Double = 0
-    Private Total_COFINS As Double = 0
-    Private Total_Outras_disp As Double = 0
     Private Total_NFe As Double = 0
     Private Total_vServ As Double = 0
-    Private Totao_vBC As Double = 0
-    Private Total_vISS As Double = 0
-    Private Total_vPIS As Double = 0
-    Private Total_vCOFINS As Double = 0
     Private serieNFe As String
     Private natOperacao As String
     Dim Retorno1Xml As Xml.XmlNode
@@ -89,18 +67,10 @@ Partial Public Class ClasseFuncoesGerais
     Public REQAtualizador As String
     Public RESPAtualizador As String
 
-    Public comPAFLegalTexto As String
-    Public comTempLegal As Boolean
-    Public comTempECF As Boolean
-    Public ComPrint As Boolean
 
-    Public CorR As String
-    Public CorG As String
-    Public CorB As String
 
     'variaveis efetuar pagamento do fechamento de conta
     Public ArquivoTxtFechamentoZip As String
-    Public TextoBoquetaBalcaoFiscal As String
     Public ValorConsumoTotal As String
     Public arzMotivoPadrao As String
 
@@ -114,7 +84,6 @@ Partial Public Class ClasseFuncoesGerais
     Public BairroTelaEntrega As String
     Public TelefoneTelaEntrega As String
     Public ObservacaoTelaEntrega As String
-    Public CupomEntrega As String
     Public PagamentoTelaEntrega As String
     Public TrocoParaTelaEntrega As String
     Public TempoPrevistoTelaEntrega As String
@@ -131,26 +100,14 @@ Partial Public Class ClasseFuncoesGerais
     Public EntregaTrocoTICKET As String
     Public EntregaREPIQUE As Boolean
     Public EntregaPERGUNTO As Boolean
-    Public CupomTelaBalcao As String
-    Public NomeTelaBalcao As String
-    Public ContadorImpressos As Integer
-    Public ComputadorTeste As String
-    Public PortaTeste As String
-    Public ImpressoraTeste As String
-    Public AvancoTeste As String
 
 
-    Public ConfiguracaoPontoProducaoMaquina As String
-    Public ConfiguracaoPontoProducaoCorte As String
-    Public ConfiguracaoPontoProducaoAvanco As String
 
     Public CodigoDesconto As String
     Public NomeDesconto As String
-    Public ValorDesconto As String
     Public ReaisDesconto As Boolean
     Public DescontoObtido As Decimal
     Public DescontoNormal As Decimal
-    Public OperadorDesconto As String
     Private _descontoCombo As Decimal
 
     Public Property DescontoCombo As Decimal
@@ -224,18 +181,10 @@ Partial Public Class ClasseFuncoesGerais
     End Property
 
     Public ExpliqueDescontoSalvar As String
-    Public ClienteDesconto As String
     Public lojaClienteDesconto As String
-    Public ValidadorDesconto As String
-    Public NumeroInteiro As String
-    Public NumeroSequencia As String
-    Public TextoImpressaoPadrao As String
-    Public TextoFidelidadeECF As String
-    Public TextoCaixaECF As String
 
     Public VarContaDestino As String
     Public VarLojaDestino As String
-    Public VarDataMaxima As String
 
     Public Shared AcessoPermitido As Boolean
 
@@ -306,12 +255,8 @@ Partial Public Class ClasseFuncoesGerais
     End Property
     Public Formula_Selecao As String
     Public Relatorio_Selecao As String
-    Public MENSAGEM_ERRO As String
     Public Chave_DataGrid As String
     Public Numero_Linhas As String
-    Public ConfigEnderecoFTP As String
-    Public ConfigUsuarioFTP As String
-    Public ConfigPaswordFTP As String
 
     Public Shared FormularioProgramaErro As String
     Public Shared ExeProgramaErro As String
@@ -326,10 +271,8 @@ Partial Public Class ClasseFuncoesGerais
     ''' ConfigUsuarioLoja, which copies it. The default store is "1" when the key is missing.
     ''' </summary>
     Public ConfigLojaPadrao As String = Configuracoes.Config.LeDadoArquivoIni("Dados do Cliente", "Loja", "1", "C:\Ms\SelleRioNet\sellerionet.ini")
-    Public Shared ConfigLoja As String
     Public ConfigUsuarioLoja As String = ConfigLojaPadrao
     Public ConfigTipo As String = "Mesa"
-    Public RespostaInputBox As String
     Public RevendaAtendenteNome As String
     Public RevendaAtendenteCodigo As Double
     Public CodigoProdutoSelecionado As String
@@ -340,39 +283,7 @@ Partial Public Class ClasseFuncoesGerais
     ''' <summary>
     ''' Carriage return plus line feed used between printed lines.
     ''' </summary>
-    Public PulaLinhaImpressao As String = vbCrLf
     Public qln As String = vbCrLf
-    Public Retorno() As String
-    Public Retorno1 As String
-    Public Retorno2 As String
-    Public Retorno3 As String
-    Public Retorno4 As String
-    Public Retorno5 As String
-    Public Retorno6 As String
-    Public Retorno7 As String
-    Public Retorno8 As String
-    Public Retorno9 As String
-    Public Retorno10 As String
-    Public Retorno11 As String
-    Public Retorno12 As String
-    Public Retorno13 As String
-    Public Retorno14 As String
-    Public Retorno15 As String
-    Public Retorno16 As String
-    Public Retorno17 As String
-    Public Retorno18 As String
-    Public Retorno19 As String
-    Public Retorno20 As String
-    Public Retorno21 As String
-    Public Retorno22 As String
-    Public Retorno23 As String
-    Public Retorno24 As String
-    Public Retorno25 As String
-    Public Retorno26 As String
-    Public Retorno27 As String
-    Public Retorno28 As String
-    Public Retorno29 As String
-    Public Retorno30 As String
     Public Retorno31 As String
     Public Retorno32 As String
     Public Retorno33 As String
@@ -404,7 +315,6 @@ Partial Public Class ClasseFuncoesGerais
     Public Retorno59 As String
     Public Retorno60 As String
 
-    Public TotalLocalImpressao As Integer
     Public CompletouFracao As Boolean
 
     Private cSenhaConexao As New claSenhaConexao
@@ -412,7 +322,6 @@ Partial Public Class ClasseFuncoesGerais
     Public EscolhaChequeBoleto As String
 
 
-    Public Expandido As String
     Public Property Normal As String
         Get
             Return _Normal
@@ -441,7 +350,6 @@ Partial Public Class ClasseFuncoesGerais
         End Set
     End Property
 
-    Public clsConnection As claConnection = Nothing
 
     Public CEP_Endereco As String
     Public CEP_Bairro As String
@@ -449,11 +357,6 @@ Partial Public Class ClasseFuncoesGerais
     Public CEP_UF As String
     Public CEP_TaxaEntrega As String
 
-    Public Endereco_CEP As String
-    Public Endereco_Bairro As String
-    Public Endereco_Cidade As String
-    Public Endereco_UF As String
-    Public Endereco_TaxaEntrega As String
 
     Public cErro As New claErro
 
@@ -471,7 +374,6 @@ Partial Public Class ClasseFuncoesGerais
     Public CalculoBase(20) As IcmsECF
     Public CalculoBaseIss(20) As IssECF
 
-    Private _socioTorcedor As IntegracaoSocioTorcedor.SocioTorcedor
 
     Public Property SocioTorcedor() As IntegracaoSocioTorcedor.SocioTorcedor
         Get
@@ -551,7 +453,6 @@ Partial Public Class ClasseFuncoesGerais
 
     Public Load_Fidelidade As Boolean = Util.Conversoes.Converters.CBool2(Configuracoes.Config.LeDadoArquivoIni("Fidelidade", "Load Fidelidade", "1", "C:\ms\sellerionet\sellerionet.ini"))
 
-    Private _spdNFeDatasetX As NFeDataSetX.spdNFeDataSetX
 
     Private _spdNFeX As NFeX.spdNFeX
 
@@ -580,7 +481,6 @@ Partial Public Class ClasseFuncoesGerais
     End Property
     Public ErroCupomTotalizado As Boolean = False
 
-    Public QuantidadeMultilojas As Integer = 0
 
     Private m_tblIdentidadeSellerio As Dictionary(Of String, DataTable)
 
@@ -754,7 +654,7 @@ Partial Public Class ClasseFuncoesGerais
             ' The value comes from a parsed Long, so it is written into the SQL unquoted. Every
             ' transfer row whose destination is this table is removed.
             Dim strSql As String = String.Format(CultureInfo.InvariantCulture, "DELETE [Transferencia Mesa ECF] WHERE [Mesa Destino] = {0}", numeroMesa)
-            BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, strSql, Configuracoes.Config.TemWEB, True, False)
+            DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, strSql, Configuracoes.Config.TemWEB, True, False)
 
         Catch ex As Exception
             ' Errors are logged and swallowed, so callers cannot tell whether the rows were
@@ -805,7 +705,6 @@ Partial Public Class ClasseFuncoesGerais
 #End Region
 
     Private Shared VazioTxt As String = ""
-    Private Shared Nullo As String = ""
 
 End Class
 

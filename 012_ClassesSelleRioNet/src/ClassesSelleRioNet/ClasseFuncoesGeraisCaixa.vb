@@ -12,10 +12,9 @@ Imports ClassesSelleRioNet.ChangeLog.Constantes
 Imports System.IO.Compression
 Imports System.Data.Sql
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
-    Public Property Normal As String
 
 
 #Region "StFunçoes"
@@ -313,7 +312,7 @@ Partial Public Class ClasseFuncoesGerais
                 ' attached database files open.
                 CompactaBasesSQL()
 
-                If Not BancoDados.Util.DBUtil.DesatacharSQL(NomeBase, False) Then
+                If Not DBUtil.DesatacharSQL(NomeBase, False) Then
                     MsgBox("Erro ao tentar desatachar banco (" & NomeBase & ") ! ", MsgBoxStyle.Critical + MsgBoxStyle.ApplicationModal, Configuracoes.Config.paf_nome)
                     Exit Function
                 End If
@@ -327,7 +326,7 @@ Partial Public Class ClasseFuncoesGerais
                 ' Rows(0) is the data file and Rows(1) the log, because of the FILEID order in
                 ' GetPathFileNameDB. The base is reattached from its original paths, since the
                 ' copy leaves the files in place.
-                If Not BancoDados.Util.DBUtil.AtacharSQL(NomeBase, caminhosDB.Tables(0).Rows(0)("FILENAME").ToString().Trim(), caminhosDB.Tables(0).Rows(1)("FILENAME").ToString().Trim()) Then
+                If Not DBUtil.AtacharSQL(NomeBase, caminhosDB.Tables(0).Rows(0)("FILENAME").ToString().Trim(), caminhosDB.Tables(0).Rows(1)("FILENAME").ToString().Trim()) Then
                     MsgBox("Erro ao tentar atachar banco !", MsgBoxStyle.Critical + MsgBoxStyle.ApplicationModal, Configuracoes.Config.paf_nome)
                     Exit Function
                 End If

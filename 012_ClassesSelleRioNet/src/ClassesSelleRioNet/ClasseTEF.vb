@@ -1,7 +1,7 @@
 Imports System.Runtime.InteropServices
 Imports Util.FileIO
 Imports Util.Conversoes.Converters
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Public Class ClasseTEF
 
 

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Plain settings holder with no checks, so paths may be empty and QuantidadeVias zero unless
 ''' callers set them.

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Holds one store's printer data as plain strings. Unlike the record classes it has no record type
 ''' and no formatting method. Nothing is validated, and every value stays Nothing until it is

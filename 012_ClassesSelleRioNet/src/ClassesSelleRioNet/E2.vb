@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Record E2, one stock line per product, keyed by Cnpj and Codigo.
 ''' </summary>

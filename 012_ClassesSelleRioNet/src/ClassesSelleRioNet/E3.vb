@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Record E3: the printer identification plus the date and time the stock position refers to.
 ''' </summary>

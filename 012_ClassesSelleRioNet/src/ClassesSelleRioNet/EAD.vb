@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Record EAD, the closing line that carries the digital signature.
 ''' </summary>

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Values for issuing one electronic tax receipt. Most amounts are strings, so callers must format
 ''' and parse them. Only ValorAproxTribOlhoNoImposto is a Decimal.

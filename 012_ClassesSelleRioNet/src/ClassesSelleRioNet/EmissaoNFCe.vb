@@ -2,7 +2,7 @@ Imports EmissorEletronico
 Imports EmissorEletronico.Common
 Imports EmissorEletronico.Enum
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' One sale's payment amounts, items and recipient for the invoice. Amounts are held as strings, so
 ''' any parsing and number format are up to whoever reads them.

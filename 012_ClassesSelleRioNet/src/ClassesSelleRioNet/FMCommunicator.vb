@@ -5,7 +5,7 @@ Imports EmissorEletronico
 Imports EmissorEletronico.Common
 Imports EmissorEletronico.Enum
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Public Class FMCommunicator
     Inherits FiscalManagerCommunicator
 

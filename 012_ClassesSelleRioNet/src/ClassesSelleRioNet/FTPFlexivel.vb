@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Both strings are built once, when the class is first used, so later changes to
 ''' Configuracoes.Config are not picked up by them.

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' This module field is shared process-wide and stays Nothing until a sector is assigned.
 ''' </summary>

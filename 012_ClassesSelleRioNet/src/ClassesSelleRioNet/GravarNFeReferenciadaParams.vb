@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Immutable parameter set: every value is fixed in the constructor and exposed only through
 ''' read-only properties.

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Record H2, the line for change given. Both constructors fix the record type, and the full
 ''' constructor fills every other field.

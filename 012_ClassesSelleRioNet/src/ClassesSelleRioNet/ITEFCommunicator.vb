@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Boolean members report success or failure. The others return a ResultadoTransacaoTEF describing
 ''' the outcome.

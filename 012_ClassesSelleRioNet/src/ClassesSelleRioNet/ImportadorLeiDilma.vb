@@ -5,7 +5,7 @@ Imports ClassesSelleRioNet.BancoDados.Util
 Imports System.Data.SqlClient
 Imports System.Transactions
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Public Class ImportadorLeiDilma
 
    Private client As New WebClient()

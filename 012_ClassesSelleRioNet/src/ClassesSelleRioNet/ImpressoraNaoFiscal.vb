@@ -2,7 +2,7 @@ Imports ClassesSelleRioNet
 Imports ClassesSelleRioNet.Configuracoes
 Imports System.Runtime.InteropServices
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Public Class ImpressoraNaoFiscal
 
 #Region "Declartation"

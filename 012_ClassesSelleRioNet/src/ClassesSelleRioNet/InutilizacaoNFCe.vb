@@ -3,7 +3,7 @@ Imports EmissorEletronico.Common
 Imports EmissorEletronico.Enum
 
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Data for voiding unused invoice numbers NumeroNotaInicial through NumeroNotaFinal of Serie.
 ''' </summary>

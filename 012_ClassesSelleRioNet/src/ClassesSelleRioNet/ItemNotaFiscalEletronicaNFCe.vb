@@ -10,7 +10,7 @@ Imports System.Collections.Generic
 Imports System.Transactions
 Imports System.Windows.Forms
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Public Class ItemNotaFiscalEletronicaNFCe
     Inherits ItemNotaConsumidorEletronica
 

@@ -1,6 +1,6 @@
 Imports System
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Data record for one happy-hour item in a store, linking the parent product code to the
 ''' happy-hour product code. It holds no logic or validation.

@@ -10,7 +10,7 @@ Imports ClassesSelleRioNet.Configuracoes
 Imports ClassesSelleRioNet.BancoDados
 Imports Util
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Public Class NotaFiscalNFCe
     Inherits NotaFiscalConsumidorEletronica
 

@@ -1,6 +1,6 @@
 Imports System.Runtime.CompilerServices
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Public Module ObjectExtensionMethods
 
     ''' <summary>

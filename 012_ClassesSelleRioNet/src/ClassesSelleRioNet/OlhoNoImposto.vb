@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' One row of the OlhoNoImposto tax-rate table. OlhoNoImpostoDAL.Inserir writes each property to
 ''' its column, with Codigo, EX and Tabela inserted as bare numbers.

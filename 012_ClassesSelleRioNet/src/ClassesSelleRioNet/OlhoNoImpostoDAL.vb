@@ -1,7 +1,7 @@
 Imports System.Text
 Imports System.Data.SqlClient
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Public Class OlhoNoImpostoDAL
     ''' <summary>
     ''' Empties the whole table. The connection must already be open, because this method does not

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Download details held in OlhoNoImpostoDownload. DataDownload keeps the date as the text produced
 ''' by the reader's ToString.

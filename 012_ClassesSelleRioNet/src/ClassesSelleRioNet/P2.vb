@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Record P2, one line per product with its tax data and unit price.
 ''' </summary>

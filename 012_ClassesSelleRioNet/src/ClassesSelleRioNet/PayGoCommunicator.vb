@@ -1,7 +1,7 @@
 Imports System.Text
 Imports ClassesSelleRioNet.Configuracoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Public Class PayGoCommunicator
     Inherits TEFDiscadoCommunicator
 

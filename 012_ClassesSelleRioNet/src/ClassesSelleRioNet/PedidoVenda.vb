@@ -6,7 +6,7 @@ Imports EmissorEletronico.[Enum]
 Imports RenroNex
 Imports RenroNex.Extensions
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Sales-order settings: note priorities, loan-contract lead days and freight options. They are
 ''' read and saved through stored procedures on the local data connection.

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Happy-hour rule for one product: the active weekdays, the start and end of the period, and the
 ''' discount.

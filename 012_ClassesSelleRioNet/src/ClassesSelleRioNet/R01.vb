@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Record R01: identification of the printer, the user, the software developer and the program,
 ''' plus the period the file covers. There is only a default constructor, so every field is set

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Record R02, written as one fixed-width line by GerarTextoFormatado. There is only a default
 ''' constructor, so each field is set through its property. A string left unset prints as blanks and

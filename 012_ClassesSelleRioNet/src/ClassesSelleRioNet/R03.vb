@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Builds one R03 line. TipoRegistro is fixed for the class and always opens the line.
 ''' </summary>

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Builds one R04 line for a receipt from its counters, subtotal adjustments and buyer data.
 ''' </summary>

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Builds one R05 line for a single receipt item, linked to its receipt by Coo and Ccf.
 ''' </summary>

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Builds one R06 line for another issued document, identified by its Coo, Gnf, Grg and Cdc
 ''' counters. Each counter is zero-padded to six digits.

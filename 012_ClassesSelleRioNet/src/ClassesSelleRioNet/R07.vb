@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Builds one R07 line for one payment, tied to its document by the Coo, Ccf and Gnf counters.
 ''' </summary>

@@ -1,6 +1,6 @@
 Imports ClassesSelleRioNet.Extensoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Public Class SiTefCommunicator
     Inherits TEFDiscadoCommunicator
 

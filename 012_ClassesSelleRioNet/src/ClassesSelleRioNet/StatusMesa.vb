@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Only the first member is numbered. The others are 1 to 4 by position, so inserting a member
 ''' shifts them.

@@ -1,6 +1,6 @@
 Imports ClassesSelleRioNet.Extensoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Abstract base for dedicated TEF adapters; only passes construction through.
 ''' </summary>

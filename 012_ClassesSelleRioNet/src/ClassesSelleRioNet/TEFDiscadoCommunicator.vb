@@ -8,7 +8,7 @@ Imports ClassesSelleRioNet.Configuracoes
 Imports Util
 Imports Util.Conversoes
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Talks to the payment manager only through files. Requests are written to intpos.tmp and then
 ''' renamed to the request file name. The manager acknowledges with intpos.sts and then writes the
@@ -103,7 +103,7 @@ Public MustInherit Class TEFDiscadoCommunicator
                     Me.RenomearArquivo(nomeArquivoRequisicao, Me.Configuracao.NomeCompletoArquivoPadraoSolicitacao)
                     If Me.CaputuraRetorno(nomeArquivoRetorno).Sucesso Then
                         Return True
-                    ElseIf Not File.Exists(nomeArquivoRetorno) Then
+                    ElseIf Not IO.File.Exists(nomeArquivoRetorno) Then
                         Me.IniciarGerenciadorPadrao()
                     End If
                 Loop
@@ -134,7 +134,7 @@ Public MustInherit Class TEFDiscadoCommunicator
                     Me.RenomearArquivo(nomeArquivoRequisicao, Me.Configuracao.NomeCompletoArquivoPadraoSolicitacao)
                     If Me.CaputuraRetorno(nomeArquivoRetorno).Sucesso Then
                         Return True
-                    ElseIf Not File.Exists(nomeArquivoRetorno) Then
+                    ElseIf Not IO.File.Exists(nomeArquivoRetorno) Then
                         Me.IniciarGerenciadorPadrao()
                     End If
                 Loop
@@ -149,7 +149,7 @@ Public MustInherit Class TEFDiscadoCommunicator
         Dim _resultado As New ResultadoTransacaoTEF
         Try
             _resultado.Sucesso = True
-            If File.Exists(Configuracao.NomeCompletoArquivoPadraoRetorno) Then
+            If IO.File.Exists(Configuracao.NomeCompletoArquivoPadraoRetorno) Then
                 '' tratar arquivoRetorno ( Gerenciador Padrão )
                 Dim _retornoGP = Me.TratarArquivoRetorno
                 If _retornoGP IsNot Nothing AndAlso _retornoGP.Count > 0 AndAlso _retornoGP.First.Codigo <> CODIGO_TIPO_OPERACAO Then
@@ -262,14 +262,14 @@ Public MustInherit Class TEFDiscadoCommunicator
         Dim retorno = Me.CaputuraRetorno(nomeArquivoRetorno)
         ' The manager counts as active when the status file appears within the 7-second wait, or
         ' when Ativo.001 exists.
-        gpPendente = retorno.Sucesso OrElse File.Exists(arquivoAtivo001)
+        gpPendente = retorno.Sucesso OrElse IO.File.Exists(arquivoAtivo001)
 
         If gpPendente Then
             Return True
         Else
             ' Throwing when the executable is missing is what ends the callers' start-and-retry
             ' loops. Otherwise they would keep calling IniciarGerenciadorPadrao.
-            If Not File.Exists(Me.Configuracao.NomeCompletoAplicativoGerenciador) Then
+            If Not IO.File.Exists(Me.Configuracao.NomeCompletoAplicativoGerenciador) Then
                 Throw New Exception("O gerenciador padrão não foi encontrado !")
             Else
                 Return False
@@ -700,7 +700,7 @@ Public MustInherit Class TEFDiscadoCommunicator
     '' implementação
     Protected Overridable Sub IniciarGerenciadorPadrao()
         '' exibir mensagem para o usuário iniciar gerenciador de TEF 
-        If Not File.Exists(Me.Configuracao.NomeCompletoAplicativoGerenciador) Then
+        If Not IO.File.Exists(Me.Configuracao.NomeCompletoAplicativoGerenciador) Then
             ExibirMensagemBox("O gerenciador padrão não foi encontrado !", MsgBoxStyle.Critical)
         Else
             ExibirMensagemBox("O gerenciador padrão não está ativo e será ativado automaticamente !", MsgBoxStyle.Information)
@@ -809,14 +809,14 @@ Public MustInherit Class TEFDiscadoCommunicator
 
             ' This wait has no time limit; only the 7-second wait for the status file above is
             ' bounded.
-            Do While Not File.Exists(Me.Configuracao.NomeCompletoArquivoPadraoRetorno)
+            Do While Not IO.File.Exists(Me.Configuracao.NomeCompletoArquivoPadraoRetorno)
                 Thread.Sleep(200)
             Loop
 
             ' A response whose identifier differs from the request's is deleted and the loop waits
             ' for the next one. On a match, or once the request file is gone, the request is
             ' removed and the response is accepted.
-            If File.Exists(Me.Configuracao.NomeCompletoArquivoPadraoSolicitacao) AndAlso File.Exists(Configuracao.NomeCompletoArquivoPadraoRetorno) AndAlso Not Me.CompararIdentificacaoArquivoSolicitacaoArquivoRetorno Then
+            If IO.File.Exists(Me.Configuracao.NomeCompletoArquivoPadraoSolicitacao) AndAlso IO.File.Exists(Configuracao.NomeCompletoArquivoPadraoRetorno) AndAlso Not Me.CompararIdentificacaoArquivoSolicitacaoArquivoRetorno Then
                 Kill(Me.Configuracao.NomeCompletoArquivoPadraoRetorno)
             Else
                 Me.RemoverArquivo(Me.Configuracao.NomeCompletoArquivoPadraoSolicitacao)
@@ -830,19 +830,19 @@ Public MustInherit Class TEFDiscadoCommunicator
     ''' </summary>
     Private Function AguardarArquivoRetorno(arquivoRetorno As String) As Boolean
         Dim _segundos As Integer = 0
-        Do Until File.Exists(arquivoRetorno) Or _segundos >= 7
+        Do Until IO.File.Exists(arquivoRetorno) Or _segundos >= 7
             Thread.Sleep(1000)
             _segundos += 1
         Loop
-        Return File.Exists(arquivoRetorno)
+        Return IO.File.Exists(arquivoRetorno)
     End Function
     Private Function VerificarSemOperacaoPendentes() As Boolean
         '' verificar existencia de transação pendente
-        If File.Exists(Me.Configuracao.DiretorioRetorno & "\intpos.tmp") Then
+        If IO.File.Exists(Me.Configuracao.DiretorioRetorno & "\intpos.tmp") Then
             Rename(Me.Configuracao.DiretorioRequisicao & "\intpos.tmp", Me.Configuracao.NomeCompletoArquivoPadraoRetorno)
         End If
         '' validar existencia de arquivo de retorno ( para cancelamento )
-        If File.Exists(Me.Configuracao.NomeCompletoArquivoPadraoRetorno) Then
+        If IO.File.Exists(Me.Configuracao.NomeCompletoArquivoPadraoRetorno) Then
             If Me.ExibirMensagemBox("Existe uma operação pendente, Sim cancela a operação !", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.No Then
                 Return False
             Else
@@ -868,7 +868,7 @@ Public MustInherit Class TEFDiscadoCommunicator
             ' In homologation a counter file supplies sequential identifiers, each call returning
             ' the stored value and writing value + 1. It falls back to a random number when the
             ' directory is missing or the file cannot be created.
-            If Not File.Exists(arquivoCOA01) Then
+            If Not IO.File.Exists(arquivoCOA01) Then
                 '' Se não for SERVIDOR, usar número aleatório pois este diretorio só é criado pelo Servidor.
                 If Not ComCLS.VerificaDiretorio(diretorio) Then
                     Return CInt(1000 * Rnd(1000))
@@ -898,7 +898,7 @@ Public MustInherit Class TEFDiscadoCommunicator
     ''' this spinning.
     ''' </summary>
     Protected Sub ForcarRemoverArquivo(arquivo As String)
-        Do Until Not File.Exists(arquivo)
+        Do Until Not IO.File.Exists(arquivo)
             Me.RemoverArquivo(arquivo)
         Loop
     End Sub
@@ -907,7 +907,7 @@ Public MustInherit Class TEFDiscadoCommunicator
     ''' </summary>
     Private Sub RemoverArquivo(arquivo As String)
         Try
-            If File.Exists(arquivo) Then
+            If IO.File.Exists(arquivo) Then
                 Kill(arquivo)
             End If
         Catch ex As Exception

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Values are explicit and sparse (18–21, 29, 32–42, 54–56, ...) and 0 is not a member. Check an
 ''' incoming integer with Enum.IsDefined before casting, and keep each number unchanged.

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Service rate and minimum-spend values. All are Decimals that read 0 until set, and none is
 ''' computed from another here.

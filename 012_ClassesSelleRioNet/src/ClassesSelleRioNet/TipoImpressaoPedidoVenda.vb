@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Default value 0 means non-fiscal printing; NaoImprimir is 2.
 ''' </summary>

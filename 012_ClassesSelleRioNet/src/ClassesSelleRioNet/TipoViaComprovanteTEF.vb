@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Default value 0 selects the customer copy; ViaUnica is 2.
 ''' </summary>

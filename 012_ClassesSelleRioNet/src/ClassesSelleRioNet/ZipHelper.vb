@@ -5,7 +5,7 @@ Imports Util
 Imports System.Windows.Forms
 Imports ICSharpCode.SharpZipLib.Zip
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 	''' <summary>
 	''' Shared helpers for building and extracting zip archives, plus a standard message box wrapper
 	''' used by the zip routines.
@@ -170,7 +170,7 @@ Namespace ClassesSelleRioNet
 
                 ' In whole-directory mode the check is skipped. A missing directory makes GetFiles
                 ' throw, and the Catch returns False.
-                If Not ComprimiDirInteiro AndAlso Not File.Exists(Destino) Then
+                If Not ComprimiDirInteiro AndAlso Not IO.File.Exists(Destino) Then
                     MontaMsgBox($"Arquivo {Destino} não foi encontrado para ser comprimido!", 3, ClassesSelleRioNet.Configuracoes.Config.paf_nome)
                     Return False
                 End If
@@ -291,7 +291,7 @@ Namespace ClassesSelleRioNet
             Origem = CaminhoZIP + NomeArquivoZip
             Try
                 'C H E C A   A   E X I S T E N C I A   D O   A R Q U I V O . Z I P 
-                If Not File.Exists(Origem) Then
+                If Not IO.File.Exists(Origem) Then
                     ' This box appears even when mostrarErro is False.
                     MsgBox($"Arquivo {Origem} nao foi encontrado !", MsgBoxStyle.Critical, ClassesSelleRioNet.Configuracoes.Config.paf_nome)
                     Exit Function
@@ -302,7 +302,7 @@ Namespace ClassesSelleRioNet
                 Call VerificaCaminho(Caminho)
                 ' Removing the old copy means a stale file cannot remain when the archive lacks
                 ' that entry.
-                If File.Exists(Caminho + NomeArquivo) Then Call SafeFileDelete(Caminho + NomeArquivo)
+                If IO.File.Exists(Caminho + NomeArquivo) Then Call SafeFileDelete(Caminho + NomeArquivo)
 
                 Dim fz As New FastZip
                 fz.Password = Senha

@@ -3,7 +3,7 @@ Imports ClassesSelleRioNet.Configuracoes
 Imports Util.Conversoes
 Imports Util.Numero
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 
 ''' <summary>
 ''' Shared database helpers for happy-hour rules and the bonus items of a table. ComCLS is Shared,

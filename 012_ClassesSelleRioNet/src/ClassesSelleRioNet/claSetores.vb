@@ -1,6 +1,6 @@
 Imports ClassesSelleRioNet.Configuracoes.Config
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 ''' <summary>
 ''' Only wraps DalSetores, the data access for the SetoresVenda table.
 ''' </summary>

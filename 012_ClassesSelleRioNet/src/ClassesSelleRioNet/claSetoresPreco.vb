@@ -1,7 +1,7 @@
 Imports ClassesSelleRioNet.Configuracoes.Config
 Imports Util.Conversoes.Converters
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Public Class claSetoresPreco
 
     Public Class DalSetoresPreco

@@ -11,7 +11,7 @@ Imports ECF.Bematech
 Imports ElroTor.ClasseSat
 Imports RalreTix.Models
 
-Namespace ClassesSelleRioNet
+Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
 

@@ -1,6 +1,6 @@
 Imports System.Runtime.InteropServices
 
-Namespace ClassesSelleRioNet.ClassesWindows
+Namespace ClassesMisterChefNet.ClassesWindows
 ''' <summary>
 ''' With Pack 1, two Integers make 8 bytes, matching the Win32 LUID layout.
 ''' </summary>

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet.Configuracoes
+Namespace ClassesMisterChefNet.Configuracoes
     ''' <summary>
     ''' Numbering starts at 1, so an uninitialized value of 0 matches no mode.
     ''' </summary>

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet.FidelidadeWebClasses
+Namespace ClassesMisterChefNet.FidelidadeWebClasses
 ''' <summary>
 ''' Numbering starts at 1; 0 is not a valid entry type.
 ''' </summary>

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet.FidelidadeWebClasses
+Namespace ClassesMisterChefNet.FidelidadeWebClasses
 ''' <summary>
 ''' Codes 1 to 22 are grouped by operation prefix. Success is encoded in each name, so a success
 ''' test must list 1, 3, 9, 11, 16 and 21, and 4 means partial success.

@@ -1,4 +1,4 @@
-Namespace ClassesSelleRioNet.Helpers
+Namespace ClassesMisterChefNet.Helpers
 ''' <summary>
 ''' Carries up to 60 string values plus a list. An instance counts as True when any of them holds
 ''' something.

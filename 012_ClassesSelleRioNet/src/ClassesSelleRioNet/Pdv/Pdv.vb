@@ -3,7 +3,7 @@ Imports Util.Conversoes.Converters
 Imports System.Data.SqlClient
 Imports ClassesSelleRioNet.BancoDados.Util
 
-Namespace ClassesSelleRioNet.Pdv
+Namespace ClassesMisterChefNet.Pdv
 Public Class Impressao
 
 

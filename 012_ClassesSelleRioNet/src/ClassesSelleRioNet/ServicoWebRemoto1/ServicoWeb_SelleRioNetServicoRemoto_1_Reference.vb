@@ -2,7 +2,7 @@ Option Strict On
 Option Explicit On
 
 
-Namespace ClassesSelleRioNet.ServicoWebRemoto1
+Namespace ClassesMisterChefNet.ServicoWebRemoto1
     
     ''' <summary>
     ''' Delegates for the generated web-service proxy. Regenerating the reference overwrites edits.

@@ -79,6 +79,13 @@ Namespace ClassesMisterChefNet.BancoDados.Util
 
         End Function
 
+        ''' <summary>
+        ''' Desatacha o banco do servidor local (Rede Local), como AtacharSQL o atacha.
+        ''' </summary>
+        Public Shared Function DesatacharSQL(ByVal NomeBanco As String, ByVal TemWEB As Boolean) As Boolean
+            Return DesatacharSQL2(Configuracoes.Config.ServidorDadosLocal, Configuracoes.Config.UsuarioDadosLocal, Configuracoes.Config.SenhaDadosLocal, NomeBanco)
+        End Function
+
         Public Shared Function DesatacharSQL2(ByVal ServidorBD As String, ByVal UsuarioBD As String, ByVal SenhaBD As String, ByVal NomeBanco As String) As Boolean
             Dim cn As SqlConnection
             Dim cmd As SqlCommand

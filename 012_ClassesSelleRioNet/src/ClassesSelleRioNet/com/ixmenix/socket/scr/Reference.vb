@@ -2,7 +2,7 @@ Option Strict On
 Option Explicit On
 
 
-Namespace ClassesSelleRioNet.com.ixmenix.socket.scr
+Namespace ClassesMisterChefNet.com.ixmenix.socket.scr
     
     ''' <summary>
     ''' Generated proxy delegates that are raised when the matching asynchronous sales report call
