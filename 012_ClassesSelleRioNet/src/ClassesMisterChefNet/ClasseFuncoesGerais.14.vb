@@ -361,7 +361,7 @@ Partial Public Class ClasseFuncoesGerais
 
     End Function
 
-    Public Function RetornaDataSet(ByVal strconn As String, ByVal Consulta As String, ByVal TemWEB As Boolean, Optional ByVal MostraMsgbox As Boolean = True) As DataSet
+    Public Function RetornaDataSet(ByVal strconn As String, ByVal Consulta As String, Optional ByVal TemWEB As Boolean = False, Optional ByVal MostraMsgbox As Boolean = True) As DataSet
         Dim TempoInicio As DateTime
 
         Try

@@ -341,7 +341,7 @@ Partial Public Class ClasseFuncoesGerais
         End Try
     End Function
 
-    Public Function recebidoCaixa(ByVal Conn As String, ByVal Arquivo As String, ByVal Tabela As String, ByVal Web As Boolean, Optional ByVal tratarErro As Boolean = True) As Boolean
+    Public Function recebidoCaixa(ByVal Conn As String, ByVal Arquivo As String, ByVal Tabela As String, Optional ByVal Web As Boolean = False, Optional ByVal tratarErro As Boolean = True) As Boolean
         Dim retorno As Boolean = False
         Dim zwhere As String
         Try
@@ -392,7 +392,7 @@ Partial Public Class ClasseFuncoesGerais
         Return retorno
     End Function
 
-    Public Function CaixaRecebidoInsert(ByVal Conn As String, ByVal Arquivo As String, ByVal Tabela As String, ByVal Web As Boolean, Optional ByVal tratarErro As Boolean = True) As Boolean
+    Public Function CaixaRecebidoInsert(ByVal Conn As String, ByVal Arquivo As String, ByVal Tabela As String, Optional ByVal Web As Boolean = False, Optional ByVal tratarErro As Boolean = True) As Boolean
         Dim retorno As Boolean = False
         Dim zsql As String
         Try

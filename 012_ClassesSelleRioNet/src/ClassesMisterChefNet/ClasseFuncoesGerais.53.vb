@@ -18,7 +18,7 @@ Namespace ClassesMisterChefNet
     Partial Public Class ClasseFuncoesGerais
 
 
-        Public Function ProcuraCampos1(ByVal Campo1 As String, ByVal Conexao As String, ByVal Comando As String, ByVal TemWEB As Boolean) As Boolean
+        Public Function ProcuraCampos1(ByVal Campo1 As String, ByVal Conexao As String, ByVal Comando As String, Optional ByVal TemWEB As Boolean = False) As Boolean
 
             Dim cConn As SqlClient.SqlConnection
             Dim cComm As SqlClient.SqlCommand

@@ -80,7 +80,7 @@ Partial Public Class ClasseFuncoesGerais
 
     End Function
 
-    Public Shared Function MontaMsgErro(ByVal MsgErro As String, ByVal Msg As Boolean) As String
+    Public Shared Function MontaMsgErro(ByVal MsgErro As String, Optional ByVal Msg As Boolean = True) As String
         Try
             KeyBloqueado(False)
 

@@ -192,7 +192,7 @@ Namespace ClassesMisterChefNet
                     Retorno = False
                 ElseIf Converters.CDbl2(Month(CDate(Hoje))) - Converters.CDbl2(Month(CDate(Dia))) < 0 Then
                     Retorno = True
-                ElseIf Converters.CDbl2(Day(CDate(Hoje))) - Converters.CDbl2(Day(CDate(Dia))) < 0 Then
+                ElseIf Converters.CDbl2(DateAndTime.Day(CDate(Hoje))) - Converters.CDbl2(DateAndTime.Day(CDate(Dia))) < 0 Then
                     Retorno = True
                 Else
                     Retorno = False

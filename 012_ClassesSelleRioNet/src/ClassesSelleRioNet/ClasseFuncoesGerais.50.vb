@@ -229,7 +229,7 @@ Partial Public Class ClasseFuncoesGerais
     ''' back, so callers cannot tell "not found" from "found" by the result. Passing False for
     ''' mostrarMensagemErro suppresses the network box and is handed on to the error logger.
     ''' </summary>
-    Public Function ProcuraCampoBD1(ByVal Campo1 As String, ByVal Conexao As String, ByVal Comando As String, ByVal TemWEB As Boolean, Optional ByVal mostrarMensagemErro As Boolean = True) As Boolean
+    Public Function ProcuraCampoBD1(ByVal Campo1 As String, ByVal Conexao As String, ByVal Comando As String, Optional ByVal TemWEB As Boolean = False, Optional ByVal mostrarMensagemErro As Boolean = True) As Boolean
         Dim Retorno As Boolean = False
         ZeraRetorno1()
 		Dim ultimaExecucao As DateTime

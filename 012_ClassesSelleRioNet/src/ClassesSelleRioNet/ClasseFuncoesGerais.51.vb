@@ -25,7 +25,7 @@ Partial Public Class ClasseFuncoesGerais
     ''' non-empty field name that isn't in the result throws, so the call returns False with only
     ''' the earlier slots filled.
     ''' </summary>
-    Function ProcuraCampoBD15(ByVal Campo1 As String, ByVal Campo2 As String, ByVal Campo3 As String, ByVal Campo4 As String, ByVal Campo5 As String, ByVal Campo6 As String, ByVal Campo7 As String, ByVal Campo8 As String, ByVal Campo9 As String, ByVal Campo10 As String, ByVal Campo11 As String, ByVal Campo12 As String, ByVal Campo13 As String, ByVal Campo14 As String, ByVal Campo15 As String, ByVal Conexao As String, ByVal Comando As String, ByVal TemWEB As Boolean, Optional ByVal mostrarMensagemErro As Boolean = True) As Boolean
+    Function ProcuraCampoBD15(ByVal Campo1 As String, ByVal Campo2 As String, ByVal Campo3 As String, ByVal Campo4 As String, ByVal Campo5 As String, ByVal Campo6 As String, ByVal Campo7 As String, ByVal Campo8 As String, ByVal Campo9 As String, ByVal Campo10 As String, ByVal Campo11 As String, ByVal Campo12 As String, ByVal Campo13 As String, ByVal Campo14 As String, ByVal Campo15 As String, ByVal Conexao As String, ByVal Comando As String, Optional ByVal TemWEB As Boolean = False, Optional ByVal mostrarMensagemErro As Boolean = True) As Boolean
         Dim Retorno As Boolean = False
         ' Runs before the Try, so it applies even when the query later fails.
         Call ZeraRetornos15()

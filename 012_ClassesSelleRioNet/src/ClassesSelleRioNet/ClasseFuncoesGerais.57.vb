@@ -493,15 +493,15 @@ Partial Public Class ClasseFuncoesGerais
                                                       ByVal SaldoInicial As String, _
                                                       ByVal preco As String, _
                                                       ByVal preco_medio As String, _
-                                                      ByVal venda As String, _
-                                                      ByVal entrada As String, _
-                                                      ByVal saida_almoxarifado As String, _
-                                                      ByVal Desperdicio As String, _
-                                                      ByVal saida_transf_loja As String, _
-                                                      ByVal entrada_transf_loja As String, _
-                                                      ByVal Inventario As String, _
-                                                      ByVal Inventariado As Boolean, _
-                                                      ByVal local As Boolean, _
+                                                      Optional ByVal venda As String = "", _
+                                                      Optional ByVal entrada As String = "", _
+                                                      Optional ByVal saida_almoxarifado As String = "", _
+                                                      Optional ByVal Desperdicio As String = "", _
+                                                      Optional ByVal saida_transf_loja As String = "", _
+                                                      Optional ByVal entrada_transf_loja As String = "", _
+                                                      Optional ByVal Inventario As String = "", _
+                                                      Optional ByVal Inventariado As Boolean = False, _
+                                                      Optional ByVal local As Boolean = False, _
                                                       Optional ByVal clsExecute As claConnection = Nothing) As Boolean
         ' Without a connection from the caller a new one is opened on the main data connection.
         If IsNothing(clsExecute) Then

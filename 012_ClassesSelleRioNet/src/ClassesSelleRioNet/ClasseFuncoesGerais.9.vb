@@ -234,7 +234,7 @@ Partial Public Class ClasseFuncoesGerais
     End Function
 
     'Executa um comando SQL no banco de dados passado por parametro
-    Public Shared Function InserirAtualizaRegistro(ByVal Conn As String, ByVal Comando As String, ByVal Web As Boolean) As Boolean
+    Public Shared Function InserirAtualizaRegistro(ByVal Conn As String, ByVal Comando As String, Optional ByVal Web As Boolean = False) As Boolean
 
         Dim Retorno As Boolean = False
         Dim cmd As SqlClient.SqlCommand

@@ -296,7 +296,7 @@ sair:
     ''' the tables.
     ''' </summary>
     Function RetornaConsulta(ByRef dsC As DataSet, ByVal StringConexao As String, _
-            ByVal QueryCmd As String, ByVal TemWEB As Boolean, Optional ByVal mostrarMensagemErro As Boolean = True) As Boolean
+            ByVal QueryCmd As String, Optional ByVal TemWEB As Boolean = False, Optional ByVal mostrarMensagemErro As Boolean = True) As Boolean
         Dim arr As Boolean = False
         Try
             dsC = New DataSet

@@ -255,7 +255,7 @@ Namespace ClassesMisterChefNet.BancoDados.Util
         ''' With TemWEB the command goes to the remote service and Conexao is not used. Returns
         ''' False on any error unless lancarException rethrows it.
         ''' </summary>
-        Public Shared Function QueryExecuteBD(ByVal Conexao As String, ByVal Comando As String, ByVal TemWEB As Boolean, Optional ByVal ComMsgErro As Boolean = True, Optional ByVal lancarException As Boolean = False) As Boolean
+        Public Shared Function QueryExecuteBD(ByVal Conexao As String, ByVal Comando As String, Optional ByVal TemWEB As Boolean = False, Optional ByVal ComMsgErro As Boolean = True, Optional ByVal lancarException As Boolean = False) As Boolean
 
             Dim cn As SqlConnection
             Dim cmd As SqlCommand
