@@ -11,7 +11,7 @@ Imports System.Threading.Thread
 Imports System.Data.SqlClient
 Imports RalreTix.Models
 
-Public Module FuncoesDados
+Partial Public Module FuncoesDados
 
     Public Function CopiaArquivo(ByVal Dir1 As String, ByVal Dir2 As String, ByVal Mover As Boolean, ByVal Substituir As Boolean) As Boolean
 

@@ -17,16 +17,10 @@ Imports System.Web
 Imports ClassesMisterChefNet
 Imports ClassesMisterChefNet.Configuracoes
 
-Public Module FuncoesDados
+Partial Public Module FuncoesDados
 
 #Region "VARIAVEIS PUBLICAS DO MODULO"
 
-    ''' <summary>
-    ''' ComCLS must be assigned before these routines run: access checks, cancelling and the COO
-    ''' query all go through it. Cancels that print a report also need UsarECF.
-    ''' </summary>
-    Public ComCLS As ClassesMisterChefNet.ClasseFuncoesGerais
-    Public UsarECF As TorneVan.ClassesFiscais
 
 #End Region
 
