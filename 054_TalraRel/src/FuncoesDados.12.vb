@@ -17,6 +17,41 @@ Partial Public Module FuncoesDados
     Private FRM_PedidoAux As FRM_Pedido
     Private Frm_OrcamentoAux As FRM_Orcamento
 
+    Public ReadOnly Property FRM_Vendas_Balcao_Memoria As FRM_Vendas_Balcao
+        Get
+            If FRM_Vendas_Balcao_MemoriaAux Is Nothing OrElse FRM_Vendas_Balcao_MemoriaAux.IsDisposed Then FRM_Vendas_Balcao_MemoriaAux = New FRM_Vendas_Balcao
+            Return FRM_Vendas_Balcao_MemoriaAux
+        End Get
+    End Property
+
+    Public ReadOnly Property FRM_Vendas_Cartao_Memoria As FRM_Vendas_Cartao_Consumo
+        Get
+            If FRM_Vendas_Cartao_MemoriaAux Is Nothing OrElse FRM_Vendas_Cartao_MemoriaAux.IsDisposed Then FRM_Vendas_Cartao_MemoriaAux = New FRM_Vendas_Cartao_Consumo
+            Return FRM_Vendas_Cartao_MemoriaAux
+        End Get
+    End Property
+
+    Public ReadOnly Property FRM_Vendas_Entregas_Memoria As FRM_Vendas_Entrega
+        Get
+            If FRM_Vendas_Entregas_MemoriaAux Is Nothing OrElse FRM_Vendas_Entregas_MemoriaAux.IsDisposed Then FRM_Vendas_Entregas_MemoriaAux = New FRM_Vendas_Entrega
+            Return FRM_Vendas_Entregas_MemoriaAux
+        End Get
+    End Property
+
+    Public ReadOnly Property FRM_PedidoVenda_Memoria As FRM_Pedido
+        Get
+            If FRM_PedidoAux Is Nothing OrElse FRM_PedidoAux.IsDisposed Then FRM_PedidoAux = New FRM_Pedido
+            Return FRM_PedidoAux
+        End Get
+    End Property
+
+    Public ReadOnly Property FRM_Orcamento_Memoria As FRM_Orcamento
+        Get
+            If Frm_OrcamentoAux Is Nothing OrElse Frm_OrcamentoAux.IsDisposed Then Frm_OrcamentoAux = New FRM_Orcamento
+            Return Frm_OrcamentoAux
+        End Get
+    End Property
+
     ''' <summary>
     ''' Holds the VerificaSeguranca output, which CampoLeUpdater slices for Chave2.
     ''' </summary>

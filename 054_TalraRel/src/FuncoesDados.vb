@@ -88,6 +88,9 @@ Partial Public Module FuncoesDados
     ''' </summary>
     Public ql As String = Chr(13) + Chr(10)
     Public FRM_pBar As New FRM_Barra_Proporcao
+    Public FRM_Compras As New FRM_Entrada_Compras
+    Public FRM_Procura_Cartao As New FRM_Procura_Cartoes_Portaria
+    Public FRM_CPF_CNPJ As New FRM_Cadastro_Cliente_ECFNFD
 
     ''' <summary>
     ''' Declared without a type, so this is an Object holding an Integer.
