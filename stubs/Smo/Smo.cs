@@ -1,6 +1,7 @@
 // Stand-in for SQL Server Management Objects (SMO: Microsoft.SqlServer.Management.Smo and .Common).
 // The served package (Microsoft.SqlServer.SqlManagementObjects, all served versions are 161 or later)
-// takes Microsoft.Data.SqlClient connections, not the System.Data.SqlClient ones the suite passes (the cast fails at run time), and Microsoft.Data.SqlClient does not run under Mono (it calls
+// takes Microsoft.Data.SqlClient connections, not the System.Data.SqlClient ones the suite passes
+// (the cast fails at run time), and Microsoft.Data.SqlClient does not run under Mono (it calls
 // kernel32 and its Windows-only native SNI DLL). This does the same work over System.Data.SqlClient:
 // scripts split into batches at GO lines as SMO does, databases and their files from
 // master..sysdatabases/sysaltfiles, BACKUP DATABASE with its progress messages.
