@@ -5,7 +5,6 @@ Imports ClassesDraveDex.Configuracoes
 Partial Public Class FRM_Cadastro_Cliente_ECFNFD
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Property ModoContingencia As Boolean
 
     ''' <summary>
     ''' Returns True only when every check passes. It stops at the first failing field, shows its

@@ -3,7 +3,6 @@ Imports ClassesMisterChefNet.ClasseFuncoesGerais
 Partial Public Class FRM_Lista_Produtos
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Property ModoConsulta As Boolean
 
 
     Private Sub FRM_Lista_Produtos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

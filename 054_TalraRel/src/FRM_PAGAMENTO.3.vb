@@ -56,12 +56,7 @@ Partial Public Class FRM_Pagamento
         Me.txtServico.Text = Format(ValorAcrescimo, "###,###,##0.00")
         Me.txtTotal.Text = Format(ValorTotal, "###,###,##0.00")
     End Sub
-    Public Property ValorSubtotalNFe As Decimal
-    Public Property ValorDesconto As Decimal
-    Public Property ValorAcrescimo As Decimal
-    Public Property ValorTotal As Decimal
 
-    Public Property CodigoLojaNFe As String
 
     Public Sub setSetorSelecionado(ByVal SetorSelecionado As ClassesMisterChefNet.SetorTO)
         _objSetorSelecionado = SetorSelecionado

@@ -8,7 +8,6 @@ Imports System.Data.SqlClient
 Partial Public Class FRM_Pagamento
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Property GuidVenda As GUIDVenda
 
     'GLPI 14120
 

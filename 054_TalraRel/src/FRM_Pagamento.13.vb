@@ -16,9 +16,6 @@ Partial Public Class FRM_Pagamento
 
 #Region "Propriedades"
 
-    Public Property GuidVenda As GUIDVenda
-    Public Property GuidVendaGravar As Guid
-    Public Property Combo As Combo
 
 #End Region
 

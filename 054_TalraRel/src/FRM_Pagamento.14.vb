@@ -6,8 +6,6 @@ Imports Util.Conversoes
 Partial Public Class FRM_Pagamento
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Property ModoContingencia As Boolean
-    Public Property TipoVenda As String
 
 #Region " FUNÇÕES DE CONFIGURAÇÃO DO FORMULÁRIO "
     Private Sub Click_CPF_CNPJ()

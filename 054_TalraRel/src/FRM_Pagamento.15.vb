@@ -6,7 +6,6 @@ Partial Public Class FRM_Pagamento
     Inherits DevExpress.XtraEditors.XtraForm
 
     'Controle TefDll
-    Public Property GuidVendaGravar As Guid
 
     Private Function Click_Fidelidade() As Boolean
         Dim res As Boolean = False

@@ -23,10 +23,7 @@ Partial Public Class FRM_Relatorio_Combos_Vendidos
     Friend WithEvents GridControlLojas As DevExpress.XtraGrid.GridControl
     Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
 
-    Dim ArmazenaMarcado As Boolean
-    Dim ArmazenaExpandeLoja As Boolean
     Dim ArmazenaDataExporta, ArmazenaLojaExporta As String
-    Dim CarregandoTela As Boolean
     Private Sub FRM_RelatorioFaturamento_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 

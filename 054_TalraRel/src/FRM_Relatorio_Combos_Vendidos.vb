@@ -25,19 +25,12 @@ Partial Public Class FRM_Relatorio_Combos_Vendidos
     ''' </summary>
     Private ArmazenaMarcado As Boolean = False
     Private ArmazenaExpandeLoja As Boolean = True
-    ''' <summary>
-    ''' Both export strings start as Nothing, not as an empty string, until something assigns them.
-    ''' Any code reading them first must allow for Nothing.
-    ''' </summary>
-    Private ArmazenaDataExporta As String
-    Private ArmazenaLojaExporta As String
 
     ''' <summary>
     ''' Assigning a different control to a WithEvents field detaches its handlers from the old
     ''' control and attaches them to the new one. Replacing a control by hand therefore keeps its
     ''' events wired.
     ''' </summary>
-    Friend WithEvents lblAguarde As DevExpress.XtraEditors.LabelControl
     Friend WithEvents lblRodape As DevExpress.XtraEditors.LabelControl
     Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager
     Friend WithEvents barMenu As DevExpress.XtraBars.Bar
@@ -53,12 +46,9 @@ Partial Public Class FRM_Relatorio_Combos_Vendidos
     Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
     Friend WithEvents BarDockControl4 As DevExpress.XtraBars.BarDockControl
     Friend WithEvents dlfMenu As DevExpress.LookAndFeel.DefaultLookAndFeel
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents ColValorTotal As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents ColDataVenda As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents OutlookPanelCombos As Stimulsoft.Controls.StiOutlookPanel
-    Friend WithEvents GridControlCombos As DevExpress.XtraGrid.GridControl
-    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents ColCheckFiltro As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents ColCodigoLojaFiltro As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents ColCodigoComboFiltro As DevExpress.XtraGrid.Columns.GridColumn
@@ -77,35 +67,17 @@ Partial Public Class FRM_Relatorio_Combos_Vendidos
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
-    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
-    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents RepositoryItemCalcEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
     Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents StiOutlookBarInfosProdutos As Stimulsoft.Controls.StiOutlookBar
-    Friend WithEvents OutlookPanelLojas As Stimulsoft.Controls.StiOutlookPanel
-    Friend WithEvents btMarcarTodos As Stimulsoft.Controls.StiButton
     Friend WithEvents OutlookPanelPeriodo As Stimulsoft.Controls.StiOutlookPanel
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents btFiltrar As Stimulsoft.Controls.StiButton
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents GridControlLojas As DevExpress.XtraGrid.GridControl
-    Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents RepositoryItemImageComboBox3 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
-    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents txtDataInicio As DevExpress.XtraEditors.DateEdit
-    Friend WithEvents txtDataFim As DevExpress.XtraEditors.DateEdit
-    Friend WithEvents ColLoja As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents ColDscCombo As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents ColQtd As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents ColValorCombos As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents ColValorDescUn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents ColValorDesconto As DevExpress.XtraGrid.Columns.GridColumn
 
     ''' <summary>
     ''' Every WithEvents field here stays Nothing until it is assigned. Handles clauses attach only

@@ -13,11 +13,7 @@ Imports ClassesMisterChefNet.Configuracoes
 Partial Public Class FRM_Vendas_Balcao
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Property GuidVendaGravar() As Guid
-    Public Property comboDesconto() As RenbeTia.Combo
-    Private Property m_setorVenda As SetorTO
     Private Image_Index As Integer
-    Public Property ModoContingencia As Boolean
 
     Private Function TransfereBalcao(ByVal goTable As Boolean) As Boolean
 

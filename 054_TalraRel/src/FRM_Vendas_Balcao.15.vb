@@ -6,9 +6,6 @@ Imports RenroNex
 Partial Public Class FRM_Vendas_Balcao
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Property GuidVendaGravar As Guid
-    Public Property comboDesconto As RenbeTia.Combo
-    Public Property ModoContingencia As Boolean
 
     ''' <summary>
     ''' Returns True when no grid row after itemCount has a nonzero quantity. Example: with

@@ -5,12 +5,8 @@ Imports RenbeTia
 Partial Class FRM_Vendas_Balcao
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Property GuidVendaGravar As Guid
-    Public Property TipoVenda As String
 
-    Public Property ModoContingencia As Boolean
 
-    Property comboDesconto As Combo
 
 
 

@@ -15,8 +15,6 @@ Imports RalreTix.Models
 Partial Class FRM_Vendas_Cartao_Consumo
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Property GuidVendaGravar As Guid
-    Public Property comboDesconto As RenbeTia.Combo
 
 #Region "Dados comuns a todos"
    

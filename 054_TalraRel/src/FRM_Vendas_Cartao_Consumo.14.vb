@@ -612,10 +612,7 @@ Sair:
         End Try
     End Sub
 
-    Public Property GuidVendaGravar As System.Guid
 
-    Public Property comboDesconto As RenbeTia.Combo
 
-    Public Property ArmazenaObservacao As String
 
 End Class

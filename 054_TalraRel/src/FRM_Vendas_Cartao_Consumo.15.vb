@@ -12,8 +12,6 @@ Imports RenbeTia
 Partial Public Class FRM_Vendas_Cartao_Consumo
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Property GuidVendaGravar As Guid
-    Public Property comboDesconto As Combo
 
     ''' <summary>
     ''' Prints a conference for a table ("Mesa" mode) or for a card tab. Returns True when printing

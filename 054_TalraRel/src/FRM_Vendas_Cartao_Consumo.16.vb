@@ -16,7 +16,6 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
 #Region "Declares"
 
-    Public Property comboDesconto As RenbeTia.Combo
 
 #End Region
 

@@ -7,9 +7,6 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
     Inherits DevExpress.XtraEditors.XtraForm
 
     'Repique
-    Public Property GuidVendaGravar As Guid
-    Public Property comboDesconto As Combo
-    Private Property m_setorVenda As SetorTO
 
     Private Sub btnMenuControle_Comissoes_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuControle_Comissoes.ItemClick
         Try

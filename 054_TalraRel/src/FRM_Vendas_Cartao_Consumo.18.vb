@@ -12,7 +12,6 @@ Imports Fidelidade
 Partial Public Class FRM_Vendas_Cartao_Consumo
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Property ModoContingencia() As Boolean
 
 #Region "TELA DE CARTAO BALCAO MESA CLICK"
 

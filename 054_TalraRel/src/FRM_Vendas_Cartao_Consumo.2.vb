@@ -63,10 +63,6 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
     ''' </summary>
     Public Shared TratandoItemHappyHour As Boolean = False
 
-    Public Property GuidVendaGravar As System.Guid
-    Public Property comboDesconto As RenbeTia.Combo
-    Public Property ModoContingencia As Boolean
-    Public Property ArmazenaObservacao As String
 
     Private Property m_setorVenda As ClassesMisterChefNet.SetorTO
 

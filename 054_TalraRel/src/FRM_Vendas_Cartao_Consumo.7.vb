@@ -27,7 +27,6 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
     Public Property GuidVendaGravar As System.Guid
     Public Property comboDesconto As RenbeTia.Combo
-    Public Property ModoContingencia As Boolean
     Public Property ArmazenaObservacao As String
 
 

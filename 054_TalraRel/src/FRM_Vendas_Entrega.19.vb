@@ -6,8 +6,6 @@ Partial Public Class FRM_Vendas_Entrega
 
 #Region "Declarações"
 
-    Public Property GuidVendaGravar As Guid
-    Public Property GuidVenda As GUIDVenda
 
 #End Region
 

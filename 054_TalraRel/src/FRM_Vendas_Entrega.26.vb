@@ -31,12 +31,10 @@ Partial Public Class FRM_Vendas_Entrega
     Private ArmazenaObservacao As String = ""
     Private acrescimoFracionadoItem As Decimal = 0
     Private ArmazenaID_Fracao As Integer = 0
-    Public Property GuidVendaGravar() As Guid
     Private blnBloqueiaEnter As Boolean = True
     Private tefPorDllIniciado As Boolean = False
     Private ExiteItemCanceladoPedido As Boolean = False
 
-    Public Property ModoContingencia() As Boolean = False
 
     Friend WithEvents menu1 As New MenuPAF.TaldaviaMenuFiscal
 

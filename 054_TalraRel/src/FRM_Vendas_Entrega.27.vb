@@ -9,7 +9,6 @@ Imports Util.Conversoes.Converters
 Partial Public Class FRM_Vendas_Entrega
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Property GuidVendaGravar As Guid
 
 
     ''' <summary>

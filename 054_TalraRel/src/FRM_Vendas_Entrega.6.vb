@@ -14,12 +14,11 @@ Partial Public Class FRM_Vendas_Entrega
             itemChequeFundo As Boolean, itemObserverBloqueio As String, itemNaoAceitarPendura As Boolean
     'Declarações para trabalhar com os dados do produto sem precisar de banco de dados
     Private ArmazenaCodigo As String, ArmazenaProduto As String, ArmazenaQuantidade As String,
-            ArmazenaPreco As String, ArmazenaObservacao As String, ArmazenaTablita As String,
+            ArmazenaPreco As String, ArmazenaTablita As String,
             ArmazenaPromotor As String, ArmazenaPesavel As Boolean, ArmazenaQtdeMaxima As String,
             ArmazenaPrecoMaior As String, ArmazenaUmTerco As Boolean, ArmazenaVendaFracionada As Boolean,
             ArmazenaEntregarNaMesa As String, ArmazenaSubgrupo As String, ArmazenaExigeObservacao As Boolean
-    Private ArmazenaCodigoOperador As String, ArmazenaOperador As String, ArmazenaPrecoECF As String,
-            acrescimoFracionadoItem As Decimal
+    Private ArmazenaCodigoOperador As String, ArmazenaOperador As String, ArmazenaPrecoECF As String
 
 #End Region
 #Region "Limpeza de campos"

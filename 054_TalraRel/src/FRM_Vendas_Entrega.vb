@@ -144,7 +144,6 @@ Partial Public Class FRM_Vendas_Entrega
     Private TEFAtivado As Boolean
 
 
-    Dim itemNovo As Boolean
 
     Dim Recebimento As Boolean
     Private itemEntregadorSaiu As Boolean
@@ -156,40 +155,21 @@ Partial Public Class FRM_Vendas_Entrega
     ''' </summary>
     Dim itemValorRepique As String
 
-    Private itemCodigoCliente As String
-    Private itemLojaCliente As String
 
-    Private itemChequeFundo As Boolean
 
-    Private itemObserverBloqueio As String
 
-    Private itemNaoAceitarPendura As Boolean
 
     Private itemNumero As String
 
 #End Region
 
-    Private ArmazenaProduto As String
-    Private ArmazenaQuantidade As String
-    Private ArmazenaPreco As String
 
 #Region "Taxa Cliente"
-    Private ArmazenaTablita As String
 #End Region
 
 #Region "Campos Padrões BNT e Desconto "
-    Private ArmazenaPromotor As String
-    Dim ArmazenaPesavel As Boolean
-    Dim ArmazenaQtdeMaxima As String
-    Dim ArmazenaPrecoMaior As String
-    Dim ArmazenaUmTerco As Boolean
-    Dim ArmazenaVendaFracionada As Boolean
-    Dim ArmazenaEntregarNaMesa As String
 #End Region
 
-    Dim ArmazenaSubgrupo As String
-    Dim ArmazenaExigeObservacao As Boolean
-    Dim ArmazenaOperador As String
 
     'Inventario
     Dim dataInventario As Date
@@ -200,11 +180,6 @@ Partial Public Class FRM_Vendas_Entrega
     'Inventario
 
 #Region "Finalização"
-    ''' <summary>
-    ''' Held as text like the other Armazena values; the same culture-dependent conversion applies
-    ''' before using it as a number.
-    ''' </summary>
-    Dim ArmazenaPrecoECF As String
 
 #End Region
 

@@ -8,7 +8,6 @@ Partial Public Class FRM_Vendas_Especiais
 
 #Region "Variaveis"
 
-    Public Property ObservacaoProduto As String
 
 #End Region
 

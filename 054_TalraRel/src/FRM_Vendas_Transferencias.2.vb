@@ -7,7 +7,6 @@ Imports DevExpress.XtraEditors
 Partial Public Class FRM_Vendas_Transferencias
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Property GuidAdicional As String
 
     Private Function FrmSize() As Boolean
 

@@ -6,8 +6,6 @@ Imports Util
 Partial Public Class Frm_Balcao_Touch
     Inherits System.Windows.Forms.Form
 
-    Public Property GuidVendaGravar As Guid
-    Public Property ModoContingencia As Boolean
 
 #Region "Funções de verificação de eventos."
     ''' <summary>

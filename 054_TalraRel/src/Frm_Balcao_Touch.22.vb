@@ -1,11 +1,8 @@
 Partial Public Class Frm_Balcao_Touch
     Inherits System.Windows.Forms.Form
 
-    Public Property GuidVendaGravar As Guid
 
-    Public Property ModoContingencia As Boolean
 
-    Public Property TipoVenda As String
 
     '==================================================================================================
     'Void Gerado referente ao projeto no qual foi criado um painel do ticket medio na tela das mesas

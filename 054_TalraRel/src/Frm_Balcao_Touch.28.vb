@@ -15,7 +15,6 @@ Imports System.Drawing
 Partial Public Class Frm_Balcao_Touch
     Inherits System.Windows.Forms.Form
 
-    Public Property SetorSelecionado As Boolean
 
 #Region "Mudar Opções de Tela"
 
@@ -132,7 +131,6 @@ CarregaTela:
         End If
     End Sub
 
-    Private Property m_setorVenda As SetorTO
 
     Private Function ContaFechadaCancela() As Boolean
         Dim res As Boolean = False

@@ -537,8 +537,6 @@ Partial Public Class Frm_Balcao_Touch
     Dim ArmazenaID_Fracao As Integer = 0
 
     Public vendaAberta As Boolean = False
-    Public Property ModoContingencia() As Boolean = False
-    Public Property ModoEmergencial() As Boolean = False
     Public setor As New SetorTO
 
 #End Region

@@ -8,43 +8,6 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
     Private IndiceProdutos As Integer
     Private IndiceObservacoes As Integer
 
-    Private arzOrdem2 As String
-    Private arzOrdem3 As String
-    Private arzOrdem4 As String
-    Private arzOrdem5 As String
-    Private arzOrdem6 As String
-    Private arzOrdem7 As String
-    Private arzOrdem8 As String
-    Private arzOrdem9 As String
-    Private arzOrdem10 As String
-    Private arzOrdem11 As String
-    Private arzOrdem12 As String
-    Private arzOrdem13 As String
-    Private arzOrdem14 As String
-    Private arzOrdem15 As String
-    Private arzOrdem16 As String
-    Private arzOrdem17 As String
-    Private arzOrdem18 As String
-    Private arzOrdem19 As String
-    Private arzOrdem20 As String
-    Private arzOrdem21 As String
-    Private arzOrdem22 As String
-    Private arzOrdem23 As String
-    Private arzOrdem24 As String
-    Private arzOrdem25 As String
-    Private arzOrdem26 As String
-    Private arzOrdem27 As String
-    Private arzOrdem28 As String
-
-    Private arzOrdem29 As String
-    Private arzOrdem30 As String
-    Private arzOrdem31 As String
-    Private arzOrdem32 As String
-    Private arzOrdem33 As String
-    Private arzOrdem34 As String
-    Private arzOrdem35 As String
-    Private arzOrdem36 As String
-
     ''' <summary>
     ''' Both start as False.
     ''' </summary>

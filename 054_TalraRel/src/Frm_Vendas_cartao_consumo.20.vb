@@ -4,8 +4,6 @@ Imports ClassesMisterChefNet.Configuracoes
 Partial Public Class FRM_Vendas_Cartao_Consumo
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Property ModoContingencia As Boolean
-    Public Property ArmazenaObservacao As String
 
 #Region "ResumoMovimento"
     Private Sub ResumoMovimentoECF()

@@ -10,7 +10,6 @@ Partial Public Module FuncoesDados
     Public Licenca_CartaoBNF As Boolean   'Cartão
     Public Licenca_EntregaBNF As Boolean  'Delivery
     Public Licenca_TouchBNF As Boolean    'Touch
-    Public Property ClienteEcfNfe As ClienteEcf
     Public Property FRM_CPF_CNPJ_Touch As FRM_Escolhe_CPF_CNPJ_Touch
 
     Public Function TelaClienteTouchECFNFD() As Boolean
