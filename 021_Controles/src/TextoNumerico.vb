@@ -1,6 +1,9 @@
 Public Class TextoNumerico
     Inherits Stimulsoft.Controls.StiTextBox
 
+    ' Designer code across the suite sets these enums under many names besides the first members:
+    ' a name that means one of those is equal to it; one that means none is a value of its own,
+    ' which the Case Else branches below take.
 
     ''' <summary>
     ''' Maiusculo is the zero default, so a new box uppercases its text when it loses focus.
@@ -9,11 +12,347 @@ Public Class TextoNumerico
         Maiusculo
         Minusculo
         SemFormatacao
+        Tahoma
+        Negrito
+        Arial
+        TextBox
+        Arial_Regular_8
+        NormalHighlight
+        Times_New_Roman
+        FonteDoWindows
+        Roman
+        Windows
+        Microsoft_Sans_Serif
+        FONTE_1
+        MSSans
+        Quantidade
+        Alfanumerico
+        Todos
+        TodosCaracteres
+        grpArial
+        Courier
+        Fonte1
+        Inteiro
+        Manual
+        Consolas
+        MS_Sans_Serif
+        Courier_New
+        Helvetica
+        CARACTERE
+        Fonte_Pequena
+        SerifFontArial
+        Aleatoria
+        SegoeUIRegular
+        Time_New_Roman
+        TipoA
+        MicrosoftSansSerif
+        letrasemvalor
+        Ambos
+        Calibri11
+        NomeDaFonteUsadaNoSistema
+        Senha
+        SomenteNumeros
+        Alterar
+        FonteNegrito
+        Letra_Inteira
+        Letras
+        CourierNew_10
+        FonteBanco
+        Fonte_Escolhida
+        INI
+        Portugues
+        tVerdana
+        Arial_8_25
+        Escolhida
+        FonteRodaPe
+        ForeColorChanger
+        NaoArial
+        PrimeiraMaiusculaInicioFrase
+        ingles
+        Arial_Regular_8_Max
+        Customizada
+        Fonte11
+        Fonte_Definida
+        Italico
+        Segoe_UI
+        letracomvalor
+        ARIAL_BOLD
+        ArialNarrow
+        ArialRemove_Bordas_Aumenta_Fonte
+        Automatica
+        Branco
+        Descricao_Produto
+        Editando
+        Fixado
+        Fonte
+        FonteNova
+        FonteOriginal
+        Gerador
+        Internacional
+        LucidaConsoleFonte
+        Outra
+        PapelCupomPDV
+        Pequena
+        Pequena_2
+        Seleciona_A_Fonte
+        SomenteNumerosInteiros
+        Times
+        Times_New_Roman_74
+        Tipo1Arial
+        Vb
+        [Default] = Maiusculo
+        CaixaAlta = Maiusculo
+        CorPadrao = Maiusculo
+        DefaultFonte = Maiusculo
+        Fonte_Padrao = Maiusculo
+        Fonte_Padrão_Windows = Maiusculo
+        Fonte_Sistema = Maiusculo
+        FonteDefault = Maiusculo
+        FonteSistemaPadrao = Maiusculo
+        Maiuscula = Maiusculo
+        Padrao = Maiusculo
+        Padrao_MisterHot = Maiusculo
+        PadraoApp = Maiusculo
+        PadraoCadastro = Maiusculo
+        PadraoDaEmpresa = Maiusculo
+        PadraoFormatacao = Maiusculo
+        PadraoSistema = Maiusculo
+        PadraoWindows = Maiusculo
+        Padrão = Maiusculo
+        RetornaFontePadrao = Maiusculo
+        Sistema = Maiusculo
+        Todas_Letras_Maiusculas = Maiusculo
+        MINUSCULA = Minusculo
+        MINÚSCULA = Minusculo
+        Minúsculo = Minusculo
+        Control_Normal = SemFormatacao
+        desconhecida = SemFormatacao
+        Escolha_Normal = SemFormatacao
+        Fonte_Normal = SemFormatacao
+        FonteNormal = SemFormatacao
+        Nao = SemFormatacao
+        NAODEFINIDO = SemFormatacao
+        NaoEspecificada = SemFormatacao
+        Nenhum = SemFormatacao
+        Nenhum_ = SemFormatacao
+        Nenhuma = SemFormatacao
+        NenhumaCor = SemFormatacao
+        NenhumaFormata = SemFormatacao
+        NenhumaFormatacao = SemFormatacao
+        NenhumSelecionada = SemFormatacao
+        None = SemFormatacao
+        Normal = SemFormatacao
+        NULO = SemFormatacao
+        PadraoNormal = SemFormatacao
+        Regular = SemFormatacao
+        SemEscolha = SemFormatacao
     End Enum
     Enum TipoGotFocus
         MarcarTudo
         PosicionarFinal
         PosicionarInicio
+        Nenhum
+        TextoInteiroZerarCampo
+        Sim
+        MudarCorGotFocus
+        Cor_0
+        Cinza
+        CorDeFundo
+        Botao
+        SomenteFundo
+        Retangulo
+        SomenteLeitura
+        Cor
+        T
+        AreaDados
+        CorBack000
+        Manual
+        CorDeFundoGotFocus
+        OBRIGATORIO
+        NivelBrowese
+        Limpa
+        BackColor_ForeColor
+        Desabilitado
+        Novo
+        Zero
+        ApenasCorDeFundo
+        Azul
+        ColorTipo2
+        Maiusculo
+        permanecerTexto
+        Aplicar
+        Atualizado
+        Automatico
+        LimpaTexto
+        NumeroInteiro
+        SoftBlue
+        Um
+        Avancado
+        CorNoFoco
+        FundoBrancoEhAzulClaro
+        MudarCor
+        SoftGreen
+        BRANCO
+        ComCor
+        Continuar
+        Dentro
+        A_Cor
+        AlteraCor
+        BackColorAmarelo
+        CORFUNDO
+        CorFont
+        Embaixo
+        GrayAzul
+        HightLight
+        MaisczNoedRaOu
+        Numerico
+        PrimeiroDaDireita
+        Texto
+        Textoinverso
+        textcaixaalta
+        AMARELO_CLARO
+        Amarelo
+        ApenasCursor
+        BackColorCinza
+        C_Cor
+        Codigo
+        Colorir
+        ComCorFoco
+        ComFoco
+        Contexto
+        Cor1
+        CorAlternada01
+        CorDeFundoAzul
+        Cor_1
+        Fonte1
+        Formatacao
+        FundoLaranja
+        Habilitado
+        Laranja
+        LigadoEHachurado
+        LimparHabilitado
+        Lostfocus
+        Memorizar
+        Metodo1
+        Mudar
+        MudarCorDeFundo
+        NumeroReal
+        Numeros
+        Objeto
+        PintarCampo
+        Preenchido
+        SOLID
+        SomenteMudarCor
+        Tab
+        Tiago
+        fdControle
+        [Select] = MarcarTudo
+        Comum = MarcarTudo
+        Cor_Padrao = MarcarTudo
+        Cor_Padrão = MarcarTudo
+        Cor_Padrão_do_Sistema = MarcarTudo
+        CorNormaldoSistema = MarcarTudo
+        CorPadrao = MarcarTudo
+        Deixa_Normal = MarcarTudo
+        gfAllSelect = MarcarTudo
+        GotFocusNormal = MarcarTudo
+        GotFocusPadrao = MarcarTudo
+        GotFocusSelTexto = MarcarTudo
+        grpSelecionaTudo = MarcarTudo
+        Inverte = MarcarTudo
+        Inverter = MarcarTudo
+        Marcar_Tudo = MarcarTudo
+        MarcarTexto = MarcarTudo
+        Normal = MarcarTudo
+        Padrao = MarcarTudo
+        PadraoDaCaixa = MarcarTudo
+        PadraoDoSistema = MarcarTudo
+        PadraoSelecionarTexto = MarcarTudo
+        PadraoSistema = MarcarTudo
+        PadraoWindowns = MarcarTudo
+        Padrão = MarcarTudo
+        ResaltaTexto = MarcarTudo
+        RetornaCorPadrao = MarcarTudo
+        SelecAll = MarcarTudo
+        Selecao = MarcarTudo
+        SelecaoForeColor = MarcarTudo
+        Seleciona = MarcarTudo
+        SELECIONA_TUDO = MarcarTudo
+        SelecionaCampo = MarcarTudo
+        Selecionado = MarcarTudo
+        SelecionaOTextoDocampo = MarcarTudo
+        Selecionar = MarcarTudo
+        Selecionar_Conteudo = MarcarTudo
+        Selecionar_Tudo = MarcarTudo
+        SelecionarTexto = MarcarTudo
+        SelecionarTudo = MarcarTudo
+        SelecionaTexto = MarcarTudo
+        SelecionaTodosDigitos = MarcarTudo
+        SelecionaTodoTexto = MarcarTudo
+        SelecionaTudo = MarcarTudo
+        Selecione = MarcarTudo
+        SelectAll = MarcarTudo
+        SelectText = MarcarTudo
+        SelectTudo = MarcarTudo
+        SistemaPadrao = MarcarTudo
+        StandardBranca = MarcarTudo
+        TextBoxPadrao = MarcarTudo
+        Texto_Selecionado = MarcarTudo
+        textoSelecionado = MarcarTudo
+        TextoSelecionadoTotal = MarcarTudo
+        TextoTodo = MarcarTudo
+        TextSelection = MarcarTudo
+        Todo = MarcarTudo
+        Todo_texto = MarcarTudo
+        TodoCampo = MarcarTudo
+        TodoConteudo = MarcarTudo
+        Todos = MarcarTudo
+        TodoTexto = MarcarTudo
+        Tudo = MarcarTudo
+        TudoSelecionado = MarcarTudo
+        Desligado = Nenhum
+        FocusDestaqueSemSelecionar = Nenhum
+        gfNone = Nenhum
+        Manter = Nenhum
+        Nad = Nenhum
+        Nada = Nenhum
+        Nao = Nenhum
+        NaoAltera = Nenhum
+        NaoAlterarConfiguracoes = Nenhum
+        NaoAplicar = Nenhum
+        NaoEspecificado = Nenhum
+        NaoMudaCor = Nenhum
+        None = Nenhum
+        Nulo = Nenhum
+        Não = Nenhum
+        Sem_Acao = Nenhum
+        Sem_Cor = Nenhum
+        Sem_Cor_no_Foco = Nenhum
+        Sem_Foco = Nenhum
+        Sem_Sel = Nenhum
+        Sem_Selecao = Nenhum
+        SemAçaoFoco = Nenhum
+        SemCor = Nenhum
+        SemFoco = Nenhum
+        SemPadrão = Nenhum
+        SemSelecao = Nenhum
+        SemSelecionar = Nenhum
+        SemSeleção = Nenhum
+        CursorNoFinal = PosicionarFinal
+        GoToEnd = PosicionarFinal
+        Textoapos = PosicionarFinal
+        AlinhaEsquerda = PosicionarInicio
+        digitoNoInicio = PosicionarInicio
+        GoToStart = PosicionarInicio
+        Inicio = PosicionarInicio
+        leftToRight = PosicionarInicio
+        PRIMEIRO_CARACTER = PosicionarInicio
+        PRIMEIRO_DIGITO = PosicionarInicio
+        PrimeiroDoTexto = PosicionarInicio
+        SelDaEsquerda = PosicionarInicio
+        SelecFirstName = PosicionarInicio
+        Seleciona1Letra = PosicionarInicio
+        TextoanTes = PosicionarInicio
     End Enum
     Enum TipoFormatacao
         Nenhum
@@ -30,6 +369,305 @@ Public Class TextoNumerico
         Numerico_Virgula_Negativo
         Telefone
         Celular
+        Cpf_Cnpj
+        M
+        Variável
+        Composicao
+        M2
+        outros
+        Separador_de_Milhar
+        UmCaracter
+        CpfCnpj
+        Curta
+        DataCr
+        MaiscarasDesativadas
+        N
+        N0_4
+        PRODUTO
+        Personalizado
+        SenhaPowerTouch
+        SomenteDATAeHORA
+        TelefoneCEP
+        UnidadeComFator
+        Automática
+        Cartao
+        CepCpfCnpj
+        CnpjEstadual
+        DadosData
+        DataHora
+        Formatação_Esquerda
+        Inicial
+        IntPositivo
+        MacAddress
+        Manual
+        Mascara
+        MaskZeroEsquerfa
+        Módulo10
+        N0_3
+        Nota
+        PedidoControleMesa
+        Pre_data_hora
+        Proprio
+        QDBRL
+        Teclado
+        Zeros
+        _11
+        halitepaulo
+        haliteulport
+        CGC = CNPJ
+        CNPJs = CNPJ
+        TipoCNPJ = CNPJ
+        TipoCPF = CPF
+        txCPF = CPF
+        CEPs = Cep
+        txCEP = Cep
+        Data_BR = Data
+        Data_DD_MM_AAAA = Data
+        Data_de_Navegacao = Data
+        DataCompleta = Data
+        DataCurta = Data
+        DataDMA = Data
+        DatadoCalendario = Data
+        DataPequena = Data
+        Datas = Data
+        DataSemBarra = Data
+        DDMMAAAA = Data
+        paulo_data = Data
+        txData = Data
+        Minuto = Hora
+        Estadual = Inscricao
+        IE = Inscricao
+        IESs = Inscricao
+        Inscricao_Estadual = Inscricao
+        InscricaoEstadual = Inscricao
+        [Default] = Nenhum
+        [String] = Nenhum
+        _Normal = Nenhum
+        _String = Nenhum
+        Aberto = Nenhum
+        Alfa = Nenhum
+        Alfa_Numerico = Nenhum
+        ALFABETICO = Nenhum
+        AlfaNumerico = Nenhum
+        ApenasLetras_Numeros = Nenhum
+        Caixa_Alta = Nenhum
+        CaixaBaixa = Nenhum
+        Comum = Nenhum
+        DadosTexto = Nenhum
+        fdSemFormatacao = Nenhum
+        fmNenhum = Nenhum
+        fStringNumerosLetras = Nenhum
+        ftDefault = Nenhum
+        Geral = Nenhum
+        grpCapitalAlfa = Nenhum
+        grpTexto = Nenhum
+        Letra = Nenhum
+        Letra_de_Forma = Nenhum
+        Letras = Nenhum
+        LETRAS_NUMEROS = Nenhum
+        Livre = Nenhum
+        Maiuscula = Nenhum
+        Maiusculo = Nenhum
+        NAO_DEFINIDO = Nenhum
+        NaoEspecificado = Nenhum
+        NaoFormatado = Nenhum
+        NaoTem = Nenhum
+        NaoTemNada = Nenhum
+        Nenhum_ = Nenhum
+        Nenhuma = Nenhum
+        NenhumFormato = Nenhum
+        NomeArquivo = Nenhum
+        Normal = Nenhum
+        Padrao = Nenhum
+        Padrão = Nenhum
+        PermitirTudo = Nenhum
+        Sem = Nenhum
+        Sem_Formatacao = Nenhum
+        Sem_Formatação = Nenhum
+        SEM_VALOR = Nenhum
+        SemCaracterEspecial = Nenhum
+        SemFormatacao = Nenhum
+        SemFormato = Nenhum
+        SemParenteses = Nenhum
+        Somente_Texto = Nenhum
+        SomenteAlfabeticoNumerico = Nenhum
+        Standard = Nenhum
+        sTexto = Nenhum
+        Texto = Nenhum
+        Texto_Capitalize_Letras = Nenhum
+        Texto_Letras_Maiusculas = Nenhum
+        Texto_Maiusculo = Nenhum
+        Texto_Normal = Nenhum
+        TextoEsquerda = Nenhum
+        TextoLivre = Nenhum
+        TextoMaiusculo = Nenhum
+        Textos = Nenhum
+        Todos = Nenhum
+        tpForcaNormal = Nenhum
+        txSemFormatacao = Nenhum
+        Varchar = Nenhum
+        _Numerico = Numerico
+        AceitaSomenteNumeros = Numerico
+        ApenasNumeros = Numerico
+        COD_BARRA = Numerico
+        Codigo = Numerico
+        CODIGO_CHEFIA = Numerico
+        Codigo_de_Barras = Numerico
+        Codigo_Loja = Numerico
+        CodigoBarra = Numerico
+        CodigoBarras = Numerico
+        CodigoBarras_e_NumeroFicha = Numerico
+        CodigoProduto = Numerico
+        Codigos_Numeros = Numerico
+        CodProduto = Numerico
+        DadosNumericos = Numerico
+        Decimal0 = Numerico
+        Decimal_0_Zero = Numerico
+        Estoque = Numerico
+        ft07Numeros = Numerico
+        grpInteiro = Numerico
+        halite_somente_numeros = Numerico
+        haliteulport_somente_numeros = Numerico
+        IntegerGrande = Numerico
+        Inteiro = Numerico
+        Inteiro13 = Numerico
+        Inteiro14Digitos = Numerico
+        Inteiro4 = Numerico
+        Inteiro8Digitos = Numerico
+        Inteiro9 = Numerico
+        Inteiro_0_nenhum_zero_a_esquerda_com_TAG = Numerico
+        InteiroPositivo = Numerico
+        Inteiros = Numerico
+        InteiroSemPonto = Numerico
+        InteiroSemSeparador = Numerico
+        N0 = Numerico
+        Numeric = Numerico
+        Numerica = Numerico
+        Numerico0Decimal = Numerico
+        Numerico_8 = Numerico
+        Numerico_Inteiro = Numerico
+        NumericoDeNavegacao = Numerico
+        NumericoSemDecimal = Numerico
+        Numero = Numerico
+        Numero4Digitos = Numerico
+        Numero_Do_Tipo_Caixa_Registradora = Numerico
+        Numero_Generico_1 = Numerico
+        Numero_Inteiro = Numerico
+        Numero_Padrao = Numerico
+        Numero_Sem_Caracteres = Numerico
+        Numero_Sem_Ponto = Numerico
+        NumeroInteiro = Numerico
+        NumeroInteiro4EZeros = Numerico
+        NumeroRemessa = Numerico
+        Numeros = Numerico
+        Numeros_Inteiros = Numerico
+        NumeroSemFracao = Numerico
+        NumeroSimples = Numerico
+        NumerosIntegros = Numerico
+        NumerosSemSeparador = Numerico
+        NuméricaComMáscara = Numerico
+        NuméricaInteira = Numerico
+        Qtd3Numeros = Numerico
+        Quantidade = Numerico
+        sInteiro = Numerico
+        SO_NUMEROS = Numerico
+        Somente_Inteiro = Numerico
+        Somente_Numeros = Numerico
+        SomenteNumerico = Numerico
+        SomenteNumeros = Numerico
+        SoNumero = Numerico
+        SoNumeros = Numerico
+        Só_Numeros_Formata_Bonito = Numerico
+        TodosNumerosInteiros = Numerico
+        txNumero_Inteiro = Numerico
+        ZZZZZ9 = Numerico
+        [Decimal] = Numerico_Virgula
+        [Double] = Numerico_Virgula
+        _Decimal = Numerico_Virgula
+        AuxVlrMonetario9x4 = Numerico_Virgula
+        Brasileiro4 = Numerico_Virgula
+        ComCentavos = Numerico_Virgula
+        Comissao = Numerico_Virgula
+        comoMoeda = Numerico_Virgula
+        Contábil = Numerico_Virgula
+        De_2_Casas_Decimais = Numerico_Virgula
+        Decimais_2 = Numerico_Virgula
+        Decimal2 = Numerico_Virgula
+        Decimal20pnts = Numerico_Virgula
+        Decimal2C = Numerico_Virgula
+        Decimal3 = Numerico_Virgula
+        Decimal321 = Numerico_Virgula
+        Decimal3Digitos = Numerico_Virgula
+        Decimal_2_Dois = Numerico_Virgula
+        Decimal_3 = Numerico_Virgula
+        Decimal_Positivo = Numerico_Virgula
+        DecimalDois = Numerico_Virgula
+        DecimalPositivo = Numerico_Virgula
+        DecimalSemSeparador = Numerico_Virgula
+        Desconto_Porcentagem = Numerico_Virgula
+        DigValor = Numerico_Virgula
+        Dinheiro = Numerico_Virgula
+        Dinheiro2Decimais = Numerico_Virgula
+        Dois_Decimais = Numerico_Virgula
+        DoisDecimairPositivo = Numerico_Virgula
+        Duas_Casas_Decimais = Numerico_Virgula
+        DuasCasas = Numerico_Virgula
+        DuasCasasDecimais = Numerico_Virgula
+        Financeiro = Numerico_Virgula
+        Float = Numerico_Virgula
+        FormatoDecimal = Numerico_Virgula
+        Icms = Numerico_Virgula
+        Moeda = Numerico_Virgula
+        Moeda_Cada_Caracter = Numerico_Virgula
+        Moeda_Contabil = Numerico_Virgula
+        Moeda_Duas_Casas_Decimais = Numerico_Virgula
+        Moeda_R_Simbolo = Numerico_Virgula
+        Moeda_Zero = Numerico_Virgula
+        Moedabr = Numerico_Virgula
+        Moedas = Numerico_Virgula
+        MoedaSemSeparador = Numerico_Virgula
+        Monetaria = Numerico_Virgula
+        Monetario = Numerico_Virgula
+        MonetarioPositivo = Numerico_Virgula
+        MoneyBoleto = Numerico_Virgula
+        N4 = Numerico_Virgula
+        N6_2 = Numerico_Virgula
+        NumericoReal = Numerico_Virgula
+        Numero2Casas = Numerico_Virgula
+        numero9x2DuasCasas = Numerico_Virgula
+        NumeroComDuasCasas = Numerico_Virgula
+        NumeroComDuasCasasDecimais = Numerico_Virgula
+        NumeroRealPositivoDoisDigitos = Numerico_Virgula
+        Percentagem = Numerico_Virgula
+        Percentual = Numerico_Virgula
+        Percentual2 = Numerico_Virgula
+        PercentualDuasCasas = Numerico_Virgula
+        Porcentagem = Numerico_Virgula
+        Porcentagem_2Casas = Numerico_Virgula
+        Porcento = Numerico_Virgula
+        Preco = Numerico_Virgula
+        PrecoComDoisDecimais = Numerico_Virgula
+        PrecoVenda = Numerico_Virgula
+        SimplesPreco = Numerico_Virgula
+        Taxa = Numerico_Virgula
+        TextoDecimal = Numerico_Virgula
+        txValor = Numerico_Virgula
+        Valor = Numerico_Virgula
+        Valor_Monetario_R = Numerico_Virgula
+        ValorDinheiroSemR = Numerico_Virgula
+        ValorMercado = Numerico_Virgula
+        ValorMonetario = Numerico_Virgula
+        Varejo = Numerico_Virgula
+        Ver3Decimais = Numerico_Virgula
+        MonetarioNegativo = Numerico_Virgula_Negativo
+        Fone = Telefone
+        NumeroTelefone = Telefone
+        Numérico_Telefone = Telefone
+        Telefone_4_4 = Telefone
+        Telefone_Fixo = Telefone
+        TelefoneBrasileiro = Telefone
+        TelefoneFixo7Digitos = Telefone
+        txTelefone = Telefone
     End Enum
     Enum YesNo
         Yes
@@ -42,12 +680,177 @@ Public Class TextoNumerico
     Enum SimNao
         Sim
         Não
+        Principal
+        Secundario
+        Desabilitado = Não
+        Falso = Não
+        Inativo = Não
+        N = Não
+        Nao = Não
+        None = Não
+        [Default] = Sim
+        Ativo = Sim
+        Habilitado = Sim
+        Padrão = Sim
+        S = Sim
+        Verdadeiro = Sim
     End Enum
     Enum TipoCorDeFundo
         Nenhum
         AzulEscuro
         AzulClaro
         BrancoCinza
+        Amarelo
+        Obrigatorio
+        Todos
+        Erro
+        Node_Selecionado
+        Cor_3
+        Editando
+        Desabilitado
+        cdInSelect
+        ComValidacao
+        Sim
+        Preenchimento
+        Habilitado
+        SOMENTE_LEITURA
+        AmareloClaro
+        Escolhida
+        Grade
+        Simples_AmareloClaro
+        grpContexto
+        Amarela
+        SomenteLeitura
+        UmaCor
+        Atual
+        Cor1
+        Enabled
+        Preenchido
+        Preto
+        Verde
+        Obrigatório
+        Rosa
+        Selecionavel
+        AoSair
+        Serial
+        Todas_Rows
+        Amarelo_Claro
+        AmareloNaoEditavel
+        Aplicar
+        Mudar
+        Bloqueado
+        Cor3
+        Tag
+        Laranja
+        Um
+        CorLeave_Enter
+        Instalacao
+        AmareloPastel
+        Atualiza
+        Editar
+        Editavel
+        Foco
+        AmareloBrancoClaro
+        Cor
+        Empresa
+        FocoSim
+        LaranjaClaro
+        Neutral
+        cfQualquer
+        theme
+        Alterado
+        Delicado
+        Dinâmica
+        Disabled
+        [Integer]
+        Redondo
+        autoincrescente
+        ANTIGA_LARANJA
+        AmareloOK
+        B_U
+        Bege
+        BrancoOuAmareloComFoco
+        ComFoco
+        Cor6
+        Cor_do_Painel
+        Sombreado
+        Trocar
+        siFixa
+        window
+        Azul = AzulClaro
+        AzulEsquerda = AzulClaro
+        Blue = AzulClaro
+        Clara = AzulClaro
+        Claro = AzulClaro
+        LightCyan = AzulClaro
+        Azul_Marinho = AzulEscuro
+        ComCorRoyal = AzulEscuro
+        Escura = AzulEscuro
+        Escuro = AzulEscuro
+        BackColor_branco = BrancoCinza
+        Branca = BrancoCinza
+        Branco = BrancoCinza
+        Branco_Azul = BrancoCinza
+        Branco_Desabilitado_Cinza = BrancoCinza
+        Branco_FonteAzul = BrancoCinza
+        Branco_Habilitado = BrancoCinza
+        Branco_Leitura = BrancoCinza
+        Branco_Navy = BrancoCinza
+        Branco_Piscina = BrancoCinza
+        Branco_Salmão_Egreen = BrancoCinza
+        Branco_Transparente = BrancoCinza
+        BrancoAzulado = BrancoCinza
+        BrancoAzulIntenso = BrancoCinza
+        BrancoAzulirio = BrancoCinza
+        BrancoEhAzulClaro = BrancoCinza
+        BrancoEscuro = BrancoCinza
+        BrancoGelo = BrancoCinza
+        BrancoNaoEntrou = BrancoCinza
+        BrancoSuave = BrancoCinza
+        Cinza = BrancoCinza
+        CinzaClaro = BrancoCinza
+        CinzaClaro_Preto = BrancoCinza
+        CinzaDegrade = BrancoCinza
+        CorCinzaDeFundo = BrancoCinza
+        PadraoBranco = BrancoCinza
+        Preto_Branco = BrancoCinza
+        SimBranco = BrancoCinza
+        StandardBranca = BrancoCinza
+        White = BrancoCinza
+        Automatica = Nenhum
+        CFNormal = Nenhum
+        ControlePadrao = Nenhum
+        ControlesEditaveis = Nenhum
+        ControlLight = Nenhum
+        Cor_Padrao = Nenhum
+        Cor_Padrão = Nenhum
+        Cor_Padrão_do_Sistema = Nenhum
+        CorOriginal = Nenhum
+        CorPadrao = Nenhum
+        Desativado = Nenhum
+        fdNormal = Nenhum
+        FundoPadraodoSistema = Nenhum
+        Nada = Nenhum
+        Nao = Nenhum
+        Nenhuma = Nenhum
+        Normal = Nenhum
+        Normal_Mensagem = Nenhum
+        Normal_Observacao_2 = Nenhum
+        Null = Nenhum
+        Nunca = Nenhum
+        Original = Nenhum
+        Padrao = Nenhum
+        Padrão = Nenhum
+        Padrão_Trancado = Nenhum
+        parent = Nenhum
+        s_Padrao = Nenhum
+        Sem_Cor = Nenhum
+        semcor = Nenhum
+        SISTEMA = Nenhum
+        TextBoxPadrão = Nenhum
+        Transparent = Nenhum
+        Transparente = Nenhum
+        TransparenteComFoco = Nenhum
     End Enum
 
     Public Property Foco As TipoGotFocus
