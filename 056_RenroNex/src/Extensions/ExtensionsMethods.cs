@@ -2,6 +2,9 @@ using System;
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Globalization;
+using System.Linq;
+using System.Text;
+using System.Xml;
 
 namespace RenroNex.Extensions
 {
@@ -149,6 +152,91 @@ namespace RenroNex.Extensions
             var campo = value.GetType().GetField(value.ToString());
             var atributos = (DescriptionAttribute[])campo.GetCustomAttributes(typeof(DescriptionAttribute), false);
             return atributos.Length > 0 ? atributos[0].Description : value.ToString();
+        }
+
+        /// <summary>
+        /// The member's [AmbientValue] as T, or the member's name when it has none.
+        /// </summary>
+        public static T GetEnumAmbientValue<T>(this System.Enum value)
+        {
+            var campo = value.GetType().GetField(value.ToString());
+            var atributos = (AmbientValueAttribute[])campo.GetCustomAttributes(typeof(AmbientValueAttribute), false);
+            return (T)Convert.ChangeType(atributos.Length > 0 ? atributos[0].Value : value.ToString(), typeof(T));
+        }
+    }
+
+    public static class StringExtensionMethods
+    {
+        /// <summary>
+        /// Base64 text back to the UTF-8 text it holds.
+        /// </summary>
+        public static string Base64Decode(this string value)
+        {
+            return Encoding.UTF8.GetString(Convert.FromBase64String(value));
+        }
+
+        /// <summary>
+        /// Accented letters become plain ones (ç becomes c); with removerCaracterEspecial what is
+        /// then left outside printable ASCII (º, ª, – ...) is dropped.
+        /// </summary>
+        public static string GetStringNoAccents(this string value, bool removerCaracterEspecial = true)
+        {
+            if (value == null)
+                return null;
+
+            var texto = new StringBuilder();
+            foreach (char c in value.Normalize(NormalizationForm.FormD))
+            {
+                if (CharUnicodeInfo.GetUnicodeCategory(c) == UnicodeCategory.NonSpacingMark)
+                    continue;
+                if (removerCaracterEspecial && (c < ' ' || c > '~'))
+                    continue;
+                texto.Append(c);
+            }
+            return texto.ToString().Normalize(NormalizationForm.FormC);
+        }
+    }
+
+    public static class MaskedStringExtensionMethods
+    {
+        /// <summary>
+        /// Zeros on the left up to the width of the mask ("000000"): "42" becomes "000042".
+        /// </summary>
+        public static string FormartarZerosAEsquerda(string value, string mascara)
+        {
+            return value.PadLeft(mascara.Length, '0');
+        }
+    }
+
+    public static class NumberExtensionMethods
+    {
+        /// <summary>
+        /// Cuts the value to the given decimal places without rounding: 1.239 gives 1.23.
+        /// </summary>
+        public static decimal TruncateDigits(this decimal value, int digits)
+        {
+            decimal fator = (decimal)Math.Pow(10, digits);
+            return Math.Truncate(value * fator) / fator;
+        }
+
+        /// <summary>
+        /// Rounds up to the given decimal places: 1.231 gives 1.24.
+        /// </summary>
+        public static decimal RoundUp(this decimal value, int digits)
+        {
+            decimal fator = (decimal)Math.Pow(10, digits);
+            return Math.Ceiling(value * fator) / fator;
+        }
+    }
+
+    public static class XmlElementExtensionMethods
+    {
+        /// <summary>
+        /// The first element below this one with the given tag name, or null.
+        /// </summary>
+        public static XmlElement GetChildElementByTagName(this XmlElement element, string tagName)
+        {
+            return element.GetElementsByTagName(tagName).OfType<XmlElement>().FirstOrDefault();
         }
     }
 }
