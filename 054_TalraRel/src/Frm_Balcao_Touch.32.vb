@@ -7,7 +7,6 @@ Imports PassaCard.client
 Imports DraveDex.soTecladoSiteTouch
 Imports DraveDex.ConverterDesconto
 Imports Seta
-Imports Interop
 Imports ParceriaIntegracao
 Partial Public Class Frm_Balcao_Touch
 

@@ -189,4 +189,8 @@ Namespace ServicoWebRemoto
         End Property
     End Class
     
+    Public Delegate Sub Retorna_SelecaoCompletedEventHandler(ByVal sender As Object, ByVal e As Retorna_SelecaoCompletedEventArgs)
+
+    Public Delegate Sub Retorna_Selecao_1_18CompletedEventHandler(ByVal sender As Object, ByVal e As Retorna_Selecao_1_18CompletedEventArgs)
+
 End Namespace
