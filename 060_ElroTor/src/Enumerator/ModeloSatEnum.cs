@@ -9,11 +9,11 @@ namespace ElroTor.Enumerator
         /// Bematech
         /// </summary>
         [System.ComponentModel.Description("BEMATECH")]
-        BEMATECH = 1,
+        BemaSat = 1,
         /// <summary>
         /// Gertec
         /// </summary>
         [System.ComponentModel.Description("GERSAT")]
-        GERSAT = 2
+        GertecSat = 2
     }
 }
