@@ -253,6 +253,7 @@ Public Class TextoNumerico
         Cor_Padrão_do_Sistema = MarcarTudo
         CorNormaldoSistema = MarcarTudo
         CorPadrao = MarcarTudo
+        [Default] = MarcarTudo
         Deixa_Normal = MarcarTudo
         gfAllSelect = MarcarTudo
         GotFocusNormal = MarcarTudo
@@ -529,6 +530,7 @@ Public Class TextoNumerico
         halite_somente_numeros = Numerico
         haliteulport_somente_numeros = Numerico
         IntegerGrande = Numerico
+        [Integer] = Numerico
         Inteiro = Numerico
         Inteiro13 = Numerico
         Inteiro14Digitos = Numerico
@@ -684,6 +686,7 @@ Public Class TextoNumerico
         Secundario
         Desabilitado = Não
         Falso = Não
+        [False] = Não
         Inativo = Não
         N = Não
         Nao = Não
@@ -825,6 +828,7 @@ Public Class TextoNumerico
         Cor_Padrao = Nenhum
         Cor_Padrão = Nenhum
         Cor_Padrão_do_Sistema = Nenhum
+        [Default] = Nenhum
         CorOriginal = Nenhum
         CorPadrao = Nenhum
         Desativado = Nenhum
