@@ -109,6 +109,15 @@ namespace ACTIVEZIPLib {
     [System.Runtime.InteropServices.InterfaceTypeAttribute(((short)(2)))]
     public interface _DActiveZip {
 
+        [System.Runtime.InteropServices.DispIdAttribute(1)]
+        string Password { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(2)]
+        string BasePath { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(3)]
+        bool PreservePaths { get; set; }
+
         /// <summary>
         /// PreserveSig keeps the raw return value, so these methods do not raise exceptions for COM
         /// status codes; callers must inspect the int results themselves.
@@ -261,6 +270,22 @@ namespace ACTIVEZIPLib {
     [System.Runtime.InteropServices.ComSourceInterfacesAttribute("ACTIVEZIPLib._DActiveZipEvents\0\0")]
     [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(38)))]
     public class ActiveZipClass : _DActiveZip, ActiveZip, _DActiveZipEvents_Event {
+
+        [System.Runtime.InteropServices.DispIdAttribute(1)]
+        public virtual extern string Password { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(2)]
+        public virtual extern string BasePath { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(3)]
+        public virtual extern bool PreservePaths { get; set; }
+
+        public virtual extern event _DActiveZipEvents_StatusEventHandler Status;
+        public virtual extern event _DActiveZipEvents_DataInEventHandler DataIn;
+        public virtual extern event _DActiveZipEvents_GetDataEventHandler GetData;
+        public virtual extern event _DActiveZipEvents_UnzipPreprocessFileEventHandler UnzipPreprocessFile;
+        public virtual extern event _DActiveZipEvents_ZipPreprocessFileEventHandler ZipPreprocessFile;
+        public virtual extern event _DActiveZipEvents_OverallStatusEventHandler OverallStatus;
 
         /// <summary>
         /// Bodies are supplied by the runtime through InternalCall, so these members cannot hold
