@@ -9,10 +9,10 @@ namespace RenroNex.Helpers
     /// </summary>
     internal static class InteropHelper
     {
-        [DllImport("kernel32.dll", CharSet = CharSet.Ansi, SetLastError = true)]
+        [DllImport("kernel32.dll", CharSet = CharSet.Ansi)]
         private static extern IntPtr LoadLibrary(string arquivoDll);
 
-        [DllImport("kernel32.dll", CharSet = CharSet.Ansi, SetLastError = true)]
+        [DllImport("kernel32.dll", CharSet = CharSet.Ansi)]
         private static extern IntPtr GetProcAddress(IntPtr modulo, string nomeFuncao);
 
         public static Delegate CarregarFuncao<TDelegate>(string arquivoDll, string nomeFuncao)

@@ -272,6 +272,20 @@ namespace ElroTor.Helper
         }
 
         /// <summary>
+        /// Writes obj as XML in UTF-8, without namespace declarations, to the file at arquivoXml.
+        /// </summary>
+        public static void SerializarXml<T>(T obj, string arquivoXml)
+        {
+            var namespaces = new XmlSerializerNamespaces();
+            namespaces.Add("", "");
+
+            using (var writer = XmlWriter.Create(arquivoXml, new XmlWriterSettings { Encoding = new System.Text.UTF8Encoding(false) }))
+            {
+                new XmlSerializer(typeof(T)).Serialize(writer, obj, namespaces);
+            }
+        }
+
+        /// <summary>
         /// Reads the file at path arquivoXml and maps it onto T with XmlSerializer, so T needs a
         /// public parameterless constructor.
         /// </summary>
