@@ -260,3 +260,37 @@ int SetFileTime(int handle, int creation, int lastAccess, const FILETIME_ *lastW
     }
     return futimens(handle, times) == 0;
 }
+
+/* LoadLibraryA/GetProcAddress for a DLL the code names at run time (060's SAT DLL): its name,
+   without the folder, is looked up in dllmap.txt (as Mono maps the declared DLLs), and the
+   stand-in library it names, beside this one in bin/, is opened with dlopen. */
+#include <dlfcn.h>
+
+void *LoadLibraryA(const char *arquivo)
+{
+    const char *nome = arquivo ? arquivo : "";
+    for (const char *c = nome; *c; c++)
+        if (*c == '\\' || *c == '/') nome = c + 1;
+    char linha[4096], pasta[4096] = "", caminho[4200], dll[256], lib[256];
+    FILE *f = fopen("/proc/self/maps", "r");
+    while (f && fgets(linha, sizeof linha, f)) {
+        char *p = strstr(linha, "/libkernel32.so"), *i = strchr(linha, '/');
+        if (p && i) { snprintf(pasta, sizeof pasta, "%.*s", (int)(p - i), i); break; }
+    }
+    if (f) fclose(f);
+    snprintf(caminho, sizeof caminho, "%s/../dllmap.txt", pasta);
+    void *modulo = NULL;
+    f = fopen(caminho, "r");
+    while (f && !modulo && fgets(linha, sizeof linha, f))
+        if (linha[0] != '#' && sscanf(linha, "%255s %255s", dll, lib) == 2 && strcasecmp(dll, nome) == 0) {
+            snprintf(caminho, sizeof caminho, "%s/lib%s.so", pasta, lib);
+            modulo = dlopen(caminho, RTLD_NOW);
+        }
+    if (f) fclose(f);
+    return modulo;
+}
+
+void *GetProcAddress(void *modulo, const char *nome)
+{
+    return modulo && nome ? dlsym(modulo, nome) : NULL;
+}
