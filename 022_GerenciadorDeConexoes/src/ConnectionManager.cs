@@ -73,7 +73,7 @@ namespace GerenciadorDeConexoes
             _transacao = null;
         }
 
-        public SqlDataReader GetDataReader(string sql, List<SqlParameter> parametros)
+        public SqlDataReader GetDataReader(string sql, List<SqlParameter> parametros = null)
         {
             AbrirConexao();
             SqlCommand comando = new SqlCommand(sql, _conn);
@@ -96,7 +96,7 @@ namespace GerenciadorDeConexoes
             return dr;
         }
 
-        public void ExecutarComando(string sql, List<SqlParameter> parametros, bool fecharConexao)
+        public void ExecutarComando(string sql, List<SqlParameter> parametros, bool fecharConexao = false)
         {
             AbrirConexao();
 

@@ -1,4 +1,4 @@
-using ClassesSelleRioNet;
+using ClassesMisterChefNet;
 using System;
 using System.Collections.Generic;
 using System.Data;

@@ -5,7 +5,7 @@ using System.Text;
 using GerenciadorDeConexoes;
 using System.Data.SqlClient;
 using Util.Conversoes;
-using ClassesSelleRioNet.Configuracoes;
+using ClassesMisterChefNet.Configuracoes;
 using UteisExtensions;
 
 namespace RenbeTia

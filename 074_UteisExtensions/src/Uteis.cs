@@ -33,7 +33,7 @@ namespace UteisExtensions
         /// Passes the error to the main product's error log, using a new helper instance on each
         /// call.
         /// </summary>
-        public static void GravarLogErro(Exception ex, Object objeto, String texto, Boolean mostraMensagem)
+        public static void GravarLogErro(this Exception ex, Object objeto, String texto, Boolean mostraMensagem = false)
         {
             ClassesMisterChefNet.ClasseFuncoesGerais classeFuncoesGerais = new ClassesMisterChefNet.ClasseFuncoesGerais();
 
