@@ -65,7 +65,7 @@ Public Class Banco
     ''' <summary>
     ''' On error the error is logged and Nothing is returned.
     ''' </summary>
-    Public Function ds(ByVal cmd As String, ByVal web As Boolean) As DataSet
+    Public Function ds(ByVal cmd As String, Optional ByVal web As Boolean = False) As DataSet
         Dim sqlCmd As New SqlCommand
         Dim sqlAdapt As New SqlDataAdapter
         Dim sqlDS As New DataSet
@@ -95,7 +95,7 @@ Public Class Banco
     ''' <summary>
     ''' Unlike dr and ds, this rethrows after logging. The connection is closed either way.
     ''' </summary>
-    Public Function execute(ByVal cmd As String, ByVal web As Boolean) As Boolean
+    Public Function execute(ByVal cmd As String, Optional ByVal web As Boolean = False) As Boolean
         Dim sqlCmd As SqlCommand
         Dim tempo As Date
         Try

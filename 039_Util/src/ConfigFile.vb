@@ -27,6 +27,13 @@ Public Class ConfigFile
     ByVal lpString As String, _
     ByVal lpFileName As String) As Int32
 
+    ''' <summary>
+    ''' The value from the shared file, or "" when it has none.
+    ''' </summary>
+    Public Shared Function Ler(ByVal grupo As String, ByVal key As String) As String
+        Return Ler(grupo, key, "", [file])
+    End Function
+
     Public Shared Function Ler(ByVal grupo As String, _
     ByVal key As String, ByVal padrao As String, ByVal [file] As String) As String
         Try
