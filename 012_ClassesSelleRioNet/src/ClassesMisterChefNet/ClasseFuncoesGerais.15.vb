@@ -564,5 +564,21 @@ AquiNaoImprime:
     End Function
 
 
+    ''' <summary>
+    ''' The service charge of the table in Retorno1: its subtotal (as SubtotalNumeroRetorno
+    ''' counts it) times ValorDezPorcento, a fraction (0.1 for ten percent).
+    ''' </summary>
+    Public Function CalculaTX_SERVICO(ByVal Mesa As String, ByVal CobraMaiorPreco As Boolean, ByVal ValorDezPorcento As String) As Boolean
+        CalculaTX_SERVICO = False
+        Try
+            If Not SubtotalNumeroRetorno(Mesa, CobraMaiorPreco) Then Exit Function
+            Retorno1 = CDbl2(FormataPreco(CDbl2(Retorno1) * CDbl2(ValorDezPorcento)))
+            CalculaTX_SERVICO = True
+        Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
+        End Try
+    End Function
+
 End Class
 End Namespace

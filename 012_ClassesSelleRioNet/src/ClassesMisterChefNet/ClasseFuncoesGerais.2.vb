@@ -191,8 +191,8 @@ Partial Public Class ClasseFuncoesGerais
                                                       Convert.ToString(dtSocioTorcedor.Rows(0)("Usuario")),
                                                       UsarCPTO.CriptografaMisterChef(Convert.ToString(dtSocioTorcedor.Rows(0)("Senha")), False),
                                                       Convert.ToString(dtSocioTorcedor.Rows(0)("CaminhoSaidaIntegracao")),
-                                                      Config.LeDadoArquivoIni("Socio Torcedor", "DiretorioParaBaixarArquivos", "FTPBema/OUT/", Config.DiretorioConfiguracao_MisterChefnet),
-                                                      Config.LeDadoArquivoIni("Socio Torcedor", "DiretorioParaSubirArquivos", "FTPBema/IN/", Config.DiretorioConfiguracao_MisterChefnet))
+                                                      Config.LeDadoArquivoIni("Socio Torcedor", "DiretorioParaBaixarArquivos", "FTPBema/OUT/", Config.arqConfig),
+                                                      Config.LeDadoArquivoIni("Socio Torcedor", "DiretorioParaSubirArquivos", "FTPBema/IN/", Config.arqConfig))
                 End If
 
             End If
@@ -226,7 +226,7 @@ Partial Public Class ClasseFuncoesGerais
             Config.ConfigEstado = Meio(arqSEG, 631, 100).Trim
         Else
             ' The current state is passed as the default, so a missing key leaves it unchanged.
-            Dim estadoIni As String = Util.ConfigFile.Ler("Dados do Cliente", "Estado", Config.ConfigEstado, Config.DiretorioConfiguracao_MisterChefnet)
+            Dim estadoIni As String = Util.ConfigFile.Ler("Dados do Cliente", "Estado", Config.ConfigEstado, Config.arqConfig)
             ' "NENHUM" or blank never overwrite the current state.
             If estadoIni <> "NENHUM" And estadoIni <> "" And estadoIni <> Config.ConfigEstado Then
                 Config.ConfigEstado = estadoIni

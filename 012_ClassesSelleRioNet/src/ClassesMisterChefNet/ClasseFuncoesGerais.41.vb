@@ -382,5 +382,13 @@ Partial Public Class ClasseFuncoesGerais
 
 #End Region
 
+    ''' <summary>
+    ''' Zeros up to the width: on the left ("42", 5 gives "00042"), or on the right when Direita.
+    ''' </summary>
+    Public Shared Function PreencheZeros(ByVal Texto As String, ByVal Tamanho As Integer, ByVal Direita As Boolean) As String
+        If Direita Then Return Texto.PadRight(Tamanho, "0"c)
+        Return Texto.PadLeft(Tamanho, "0"c)
+    End Function
+
 End Class
 End Namespace

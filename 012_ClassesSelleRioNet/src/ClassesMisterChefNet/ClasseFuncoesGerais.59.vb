@@ -10,7 +10,6 @@ Imports System.Data
 Imports System.Collections.Generic
 Imports System.Runtime.InteropServices
 Imports System.Security.Cryptography
-Imports System.Text.ASCIIEncoding
 Imports ClassesMisterChefNet
 Imports Util
 Imports Util.Conversoes
@@ -527,6 +526,21 @@ Partial Public Class ClasseFuncoesGerais
 		End Try
 		Return strMsgNF
 	End Function
+
+	''' <summary>
+	''' Runs the IBPTax script of the store's state and the latest version (the file the caller
+	''' found) on the local database.
+	''' </summary>
+	Private Sub RealizarCargaTabelaIBPTax()
+		Try
+			Dim Versao As String = "15.1.B"
+			If IO.File.Exists("c:\ms\misterchefnet\OlhoNoImposto\VersaoOlhoNoImposto.txt") Then Versao = IO.File.ReadAllText("c:\ms\misterchefnet\OlhoNoImposto\VersaoOlhoNoImposto.txt")
+			Dim Arquivo As String = String.Format("c:\ms\misterchefnet\OlhoNoImposto\TabelaIBPTax{0}{1}.sql", Config.ConfigEstado, Versao)
+			InserirAtualizaRegistro(Config.ConexaoDadosLocal, IO.File.ReadAllText(Arquivo), False)
+		Catch ex As Exception
+			cErro.GravaLogErro(ex, Me, "Carga da Tabela Olho No Imposto", False)
+		End Try
+	End Sub
 
 End Class
 End Namespace

@@ -513,6 +513,13 @@ Partial Public Class ClasseFuncoesGerais
         Return totalRateio
     End Function
 
+    ''' <summary>
+    ''' The PAF-ECF requirement tool's process, so FechaMesaPendentes starts it only once.
+    ''' </summary>
+    Private Function FiltraProcessos(ByVal processo As Process) As Boolean
+        Return processo.ProcessName.Equals("PafEcfRequisitoXLVII", StringComparison.OrdinalIgnoreCase)
+    End Function
+
 End Class
 
 End Namespace

@@ -121,7 +121,7 @@ Public Module TEFFactory
 
 #Region "Atributos"
 
-    Private ComCLS As New ClasseFuncoesGerais
+    Public ComCLS As New ClasseFuncoesGerais
     Private _communicator As ITEFCommunicator = Nothing
 
 #End Region

@@ -327,7 +327,7 @@ Sair_Funcao:
 
             ' With no sale GUID supplied, it is derived from the table number.
             If IsNothing(guidVendaGravar) Then
-                guidVendaGravar = ClasseFuncoesGerais.GetGuidVenda(C_dblCampo(Mesa)).ToString
+                guidVendaGravar = GetGuidVenda(C_dblCampo(Mesa)).ToString
             End If
 
             ' Sorted by closing time descending, so the most recent closed bill of this table is
@@ -564,6 +564,15 @@ Sair_Funcao:
             MsgBox(err.Message)
         End Try
     End Function
+
+    ''' <summary>
+    ''' A cancelled bill keeps no loyalty exchange: the discount and points VerificaOfertaFidelidade
+    ''' read for the sale go back to zero.
+    ''' </summary>
+    Public Sub ZerarDescontoFidelidade(ByVal guidVenda As Guid)
+        DescontoTrocaFidelidade = 0
+        PontosResgate = 0
+    End Sub
 
 End Class
 End Namespace

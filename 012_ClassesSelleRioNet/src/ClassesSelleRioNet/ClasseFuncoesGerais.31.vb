@@ -679,5 +679,41 @@ Partial Public Class ClasseFuncoesGerais
     End Function
 
 
+    ''' <summary>
+    ''' The closing part of a card check: the number of cards, what the card and the cards grouped
+    ''' with it consumed, the complement up to the minimum consumption and the total due, then the
+    ''' feed and cut codes.
+    ''' </summary>
+    Public Function ConferenciaF1Principal(ByVal Conn As String, ByVal Normal As String, ByVal Expandido As String, ByVal Mesa As String, ByVal MesaAgrupada As String,
+                                           ByVal QuantidadeCartoes As Integer, ByVal Consumacao As String, ByVal Avanco As String, ByVal CortePcl As String,
+                                           ByVal OperacaoFRM As String, ByVal ArquivoINI As String) As String
+        Dim Cupom As String = Nothing
+        Try
+            Dim Total As Double = 0
+            Dim Cartoes As New List(Of String)({Mesa})
+            Dim rsX As DataSet = RetornaDataSet(Conn, "Execute Vendas_Seleciona_Mesa_Agrupada " & Formata_Numerico_Dados(Mesa), False, True)
+            For Each linha As DataRow In rsX.Tables(0).Rows
+                If Not IsDBNull(linha("Mesa Agrupada")) Then Cartoes.Add(linha("Mesa Agrupada").ToString)
+            Next
+            For Each Cartao As String In Cartoes
+                If SubtotalNumeroRetorno(Cartao, Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior) Then Total += CDbl2(Retorno1)
+            Next
+
+            Cupom = Normal & "========================================" & PulaLinhaImpressao
+            Cupom &= Normal & "Cartoes: " & QuantidadeCartoes & PulaLinhaImpressao
+            Cupom &= Normal & "Consumido: " & FormataPreco(Total) & PulaLinhaImpressao
+            If CDbl2(Consumacao) > 0 Then
+                Cupom &= Normal & "Complemento Consumacao: " & FormataPreco(CDbl2(Consumacao)) & PulaLinhaImpressao
+            End If
+            Cupom &= Expandido & "TOTAL: " & FormataPreco(Total + CDbl2(Consumacao)) & PulaLinhaImpressao
+            Cupom &= Normal & "========================================" & PulaLinhaImpressao
+            Cupom &= Avanco & CortePcl
+        Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
+        End Try
+        Return Cupom
+    End Function
+
 End Class
 End Namespace

@@ -923,5 +923,27 @@ Partial Public Class ClasseFuncoesGerais
 
 #End Region
 
+    ''' <summary>
+    ''' Spreads the freight over the items in proportion to Quantidade x Preço, into a FreteRateado
+    ''' column; the last item takes the rounding rest, so the shares add up to the freight.
+    ''' </summary>
+    Private Sub RateiaValorFrete(ByVal ds As DataSet, ByVal valorFrete As Decimal)
+        Dim tabela As DataTable = ds.Tables(0)
+        If Not tabela.Columns.Contains("FreteRateado") Then tabela.Columns.Add("FreteRateado", GetType(Decimal))
+        Dim total As Decimal = 0
+        For Each linha As DataRow In tabela.Rows
+            total += C_decCampo(linha("Quantidade")) * C_decCampo(linha("Preço"))
+        Next
+        Dim restante As Decimal = valorFrete
+        For i As Integer = 0 To tabela.Rows.Count - 1
+            Dim parte As Decimal = restante
+            If i < tabela.Rows.Count - 1 Then
+                parte = If(total = 0, 0, Math.Round(valorFrete * C_decCampo(tabela.Rows(i)("Quantidade")) * C_decCampo(tabela.Rows(i)("Preço")) / total, 2))
+            End If
+            tabela.Rows(i)("FreteRateado") = parte
+            restante -= parte
+        Next
+    End Sub
+
 End Class
 End Namespace

@@ -1436,6 +1436,26 @@ LerProximo:
 		End Try
 		Return result
 	End Function
+	''' <summary>
+	''' Stamps the invoice number on the table's rows of the product.
+	''' </summary>
+	Private Function ColocaNumeroNFD(ByVal StringConnR As String, ByVal NumeroNFD As String, ByVal CodigoProduto As Object, ByVal Mesa As String, ByVal Web As Boolean) As Boolean
+		Try
+			Using Conn As New SqlClient.SqlConnection(StringConnR), Cmd As New SqlClient.SqlCommand("UPDATE [Movimentação] SET [Nº NFD] = @NFD WHERE [Mesa] = @Mesa AND [Código Produto] = @Produto", Conn)
+				Cmd.Parameters.AddWithValue("@NFD", CLng(NumeroNFD))
+				Cmd.Parameters.AddWithValue("@Mesa", CLng(Mesa))
+				Cmd.Parameters.AddWithValue("@Produto", CodigoProduto)
+				Conn.Open()
+				Cmd.ExecuteNonQuery()
+			End Using
+			Return True
+		Catch ex As Exception
+			MontaMsgErro(ex.Message, True)
+			MontaInsertErro(ex.Message)
+			Return False
+		End Try
+	End Function
+
 End Class
 
 End Namespace

@@ -368,5 +368,12 @@ Partial Public Class ClasseFuncoesGerais
         End Try
     End Function
 
+    ''' <summary>
+    ''' The next G-ECF NSU, one above the highest in [G-ECF Comandos], in Retorno1.
+    ''' </summary>
+    Public Function GeraNumeroGECF(ByVal Conexao As String, ByVal TemWEB As Boolean) As Boolean
+        Return ProcuraCampos1("Nsu", Conexao, "SELECT CAST(ISNULL(MAX([Nsu]), 0) + 1 AS int) AS [Nsu] FROM [G-ECF Comandos]", TemWEB)
+    End Function
+
 End Class
 End Namespace

@@ -161,7 +161,7 @@ Partial Public Class ClasseFuncoesGerais
             bulkCopy.WriteToServer(DT)
             bulkCopy.Close()
         Finally
-            bulkCopy.Dispose()
+            CType(bulkCopy, IDisposable).Dispose()
         End Try
 
         ' The copy time is stamped only after the bulk copy has succeeded.

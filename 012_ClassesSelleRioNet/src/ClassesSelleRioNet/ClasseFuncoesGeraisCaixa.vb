@@ -421,8 +421,8 @@ Partial Public Class ClasseFuncoesGerais
         ' Starts as True, so an exception here lets the close go ahead.
         Try
             ' Both checks look at the day before PesquisaData, not the day of the close.
-            Dim arzDataInventarioPPD As String = DateAdd(DateInterval.Day, -1, PesquisaData)
-            Dim arzDataInventarioPPD_SQL As String = Util.Conversoes.Converters.crtData(DateAdd(DateInterval.Day, -1, PesquisaData))
+            Dim arzDataInventarioPPD As String = DateAdd(DateInterval.Day, -1, CDate(PesquisaData))
+            Dim arzDataInventarioPPD_SQL As String = Util.Conversoes.Converters.crtData(DateAdd(DateInterval.Day, -1, CDate(PesquisaData)))
 
             'ANTES DE FECHAR O CAIXA PELTEBEX PEDE PARA QUE SEJA FEITO O CONTROLE DE INVENTARIO DO DIA ANTERIOR!!!
             If ProcuraCampos1("Valor", StringConnR, "SELECT SUM(I.[Inventário]) as [Valor] FROM [Inventario] I " & _

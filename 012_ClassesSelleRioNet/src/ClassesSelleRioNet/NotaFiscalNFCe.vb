@@ -115,11 +115,11 @@ Public Class NotaFiscalNFCe
 
         'montar dictionary
         m_tributos = New Dictionary(Of String, TributacaoEnum)
-        m_tributos.Add("N", TributacaoEnum.NaoTributavel)
-        m_tributos.Add("T", TributacaoEnum.Tributavel)
-        m_tributos.Add("F", TributacaoEnum.Substituicao)
+        m_tributos.Add("N", TributacaoEnum.NaoTributado)
+        m_tributos.Add("T", TributacaoEnum.Tributado)
+        m_tributos.Add("F", TributacaoEnum.SubstituicaoTributaria)
         m_tributos.Add("I", TributacaoEnum.Isento)
-        m_tributos.Add("S", TributacaoEnum.ISS)
+        m_tributos.Add("S", TributacaoEnum.Servico)
 
         ' Reading the property here builds and configures the communicator, so construction needs
         ' the local NFe table readable.
@@ -296,10 +296,10 @@ Public Class NotaFiscalNFCe
 
 
         dadosNota.TipoDocumento = TipoDocumentoEnum.Saida
-        dadosNota.TipoEmissao = TipoEmissaoNota.Normal
+        dadosNota.TipoEmissao = TipoEmissaoNota.EmissaoNormal
         dadosNota.IdentificacaoLocalDestino = IdentificacaoLocalDestinoEnum.OperacaoInterna
-        dadosNota.IndicadorOperacaoCosumidorFinal = IndicadorOperacaoCosumidorFinalEnum.Normal
-        dadosNota.IndicadorPresencial = IIf(emissao.EntregaADomicilio, IndicadorPresencialEnum.Entrega, IndicadorPresencialEnum.Presencial)
+        dadosNota.IndicadorOperacaoCosumidorFinal = IndicadorOperacaoCosumidorFinalEnum.Nao
+        dadosNota.IndicadorPresencial = IIf(emissao.EntregaADomicilio, IndicadorPresencialEnum.NFCeEmOperacaoComEntregaADomicilio, IndicadorPresencialEnum.OperacaoPresencial)
 
         Dim sqlSite As String, sqlLocal As String
         Dim bdSelecionado = Config.ConexaoDados
@@ -324,7 +324,7 @@ Public Class NotaFiscalNFCe
             dadosNota.NumeroNotaFiscalEletronica = Convert.ToInt32(dsLocal.Tables(0).Rows(0)("NumeroNotaAtual_NFCe")) + 1
         End If
 
-        dadosNota.Finalidade = FinalidadeEnum.NormalSemFim
+        dadosNota.Finalidade = FinalidadeEnum.NFeNormal
 
         Return dadosNota
     End Function
@@ -397,7 +397,7 @@ Public Class NotaFiscalNFCe
     Private Function carregarTransporte(emissao As EmissaoNFCe) As TransporteDTO
         Dim transporte As New TransporteDTO
         If emissao.EntregaADomicilio Then
-            transporte.ModalidadeFrete = ModalidadeFreteEnum.PorContaEmitente
+            transporte.ModalidadeFrete = ModalidadeFreteEnum.PorContaDoEmitente
             Dim emitente As EmitenteDTO = carregarEmitente()
             If (emitente IsNot Nothing) Then
                 transporte.Transportador = New TransportadorDTO
@@ -407,7 +407,7 @@ Public Class NotaFiscalNFCe
                 transporte.Transportador.Endereco = emitente.Endereco
             End If
         Else
-            transporte.ModalidadeFrete = ModalidadeFreteEnum.SemOcorrenciaTransporte
+            transporte.ModalidadeFrete = ModalidadeFreteEnum.SemFrete
         End If
 
         Return transporte
@@ -478,10 +478,10 @@ Public Class NotaFiscalNFCe
                         ' card name decides. Otherwise Credito decides, matching "CRÉDITO" in any
                         ' case but "CREDITO" only in upper case. Anything else becomes debit.
                         If cartao.Credito Is Nothing And cartao.cartaonome.ToString.ToUpper.Contains("CREDITO") OrElse cartao.Credito IsNot Nothing AndAlso (cartao.Credito.ToUpper = "CRÉDITO" Or cartao.Credito.ToString.Contains("CREDITO")) Then
-                            dto.Tipo = TipoFormaPagamentoEnum.CartaoCredito
+                            dto.Tipo = TipoFormaPagamentoEnum.CartaoDeCredito
                         Else
                             'joga crédito para cartão de crédito, e demais para cartão de débito
-                            dto.Tipo = TipoFormaPagamentoEnum.CartaoDebito
+                            dto.Tipo = TipoFormaPagamentoEnum.CartaoDeDebito
                         End If
                     End If
                     dto.Valor = Convert.ToDecimal(cartao.CartaoValor)
@@ -494,7 +494,7 @@ Public Class NotaFiscalNFCe
         'ticket
         If (Not String.IsNullOrWhiteSpace(emissao.ValorTicket) AndAlso Convert.ToDecimal(emissao.ValorTicket) > 0) Then
             dto = New FormaPagamentoDTO
-            dto.Tipo = TipoFormaPagamentoEnum.ValeAlimentacao
+            dto.Tipo = TipoFormaPagamentoEnum.Ticket
             dto.Valor = Convert.ToDecimal(emissao.ValorTicket)
 
             pagamentos.Add(dto)
@@ -502,7 +502,7 @@ Public Class NotaFiscalNFCe
 
         If (Not String.IsNullOrWhiteSpace(emissao.ValorContraVale) AndAlso Convert.ToDecimal(emissao.ValorContraVale) > 0) Then
             dto = New FormaPagamentoDTO
-            dto.Tipo = TipoFormaPagamentoEnum.ValeCombustivel
+            dto.Tipo = TipoFormaPagamentoEnum.ContraVale
             dto.Valor = Convert.ToDecimal(emissao.ValorContraVale)
 
             pagamentos.Add(dto)
@@ -511,7 +511,7 @@ Public Class NotaFiscalNFCe
         'assinada
         If (Not String.IsNullOrWhiteSpace(emissao.ValorAssinada) AndAlso Convert.ToDecimal(emissao.ValorAssinada) > 0) Then
             dto = New FormaPagamentoDTO
-            dto.Tipo = TipoFormaPagamentoEnum.ValeBanquete
+            dto.Tipo = TipoFormaPagamentoEnum.Assinada
             dto.Valor = Convert.ToDecimal(emissao.ValorAssinada)
 
             pagamentos.Add(dto)
@@ -520,7 +520,7 @@ Public Class NotaFiscalNFCe
         'cortesia
         If (Not String.IsNullOrWhiteSpace(emissao.ValorCortesia) AndAlso Convert.ToDecimal(emissao.ValorCortesia) > 0) Then
             dto = New FormaPagamentoDTO
-            dto.Tipo = TipoFormaPagamentoEnum.ValePresente
+            dto.Tipo = TipoFormaPagamentoEnum.Cortesia
             dto.Valor = Convert.ToDecimal(emissao.ValorCortesia)
 
             pagamentos.Add(dto)
@@ -703,11 +703,11 @@ Public Class NotaFiscalNFCe
 
             icmsRegimeNormal.Aliquota = drItem("imposto").ToString().ToDecimalNullableIfZero()
 
-            ' And/AndAlso bind before OrElse: Calcula always sets base and reduction, and
-            ' CalculaSeHouverAliquota only does so when the rate is above zero. The calculation
+            ' And/AndAlso bind before OrElse: Sempre always sets base and reduction, and
+            ' ComAliquotaPreenchida only does so when the rate is above zero. The calculation
             ' calls below run either way.
-            If icmsRegimeNormal.CST.CalculoAutomatico = CalculoAutomaticoEnum.Calcula OrElse
-                icmsRegimeNormal.CST.CalculoAutomatico = CalculoAutomaticoEnum.CalculaSeHouverAliquota AndAlso
+            If icmsRegimeNormal.CST.CalculoAutomatico = CalculoAutomaticoEnum.Sempre OrElse
+                icmsRegimeNormal.CST.CalculoAutomatico = CalculoAutomaticoEnum.ComAliquotaPreenchida AndAlso
                 icmsRegimeNormal.Aliquota > 0 Then
                 icmsRegimeNormal.ReducaoBaseCalculo = drItem("PER_REDUCAO_BC_ICMS").ToString().ToDecimalNullable()
                 icmsRegimeNormal.BaseCalculo = valorTotalItem
@@ -767,10 +767,10 @@ Public Class NotaFiscalNFCe
             End If
 
             ' These groups are required by the CSOSN, so a missing value is sent as zero.
-            If (icmsSimplesNacional.CSOSN.ObrigatoriedadeAliquotaCredito = ImposicaoEnum.Obrigatoria And icmsSimplesNacional.Aliquota Is Nothing) Then
+            If (icmsSimplesNacional.CSOSN.ObrigatoriedadeAliquotaCredito = ImposicaoEnum.Obrigatorio And icmsSimplesNacional.Aliquota Is Nothing) Then
                 icmsSimplesNacional.Aliquota = 0D
             End If
-            If (icmsSimplesNacional.CSOSN.ObrigatoriedadeCreditoICMS = ImposicaoEnum.Obrigatoria And icmsSimplesNacional.Credito Is Nothing) Then
+            If (icmsSimplesNacional.CSOSN.ObrigatoriedadeCreditoICMS = ImposicaoEnum.Obrigatorio And icmsSimplesNacional.Credito Is Nothing) Then
                 icmsSimplesNacional.Credito = 0D
             End If
         End If

@@ -125,13 +125,13 @@ Public Class PedidoVenda
         ModalidadesFrete.Rows.Add(foo)
 
         foo = ModalidadesFrete.NewRow()
-        foo.Item("Codigo") = ModalidadeFreteEnum.PorContaDoDestinatario
-        foo.Item("Descricao") = EnumExtensionMethods.GetEnumDescription(ModalidadeFreteEnum.PorContaDoDestinatario)
+        foo.Item("Codigo") = ModalidadeFreteEnum.PorContaDoDestinatarioRemetente
+        foo.Item("Descricao") = EnumExtensionMethods.GetEnumDescription(ModalidadeFreteEnum.PorContaDoDestinatarioRemetente)
         ModalidadesFrete.Rows.Add(foo)
 
         foo = ModalidadesFrete.NewRow()
-        foo.Item("Codigo") = ModalidadeFreteEnum.SemTransporte
-        foo.Item("Descricao") = EnumExtensionMethods.GetEnumDescription(ModalidadeFreteEnum.SemTransporte)
+        foo.Item("Codigo") = ModalidadeFreteEnum.SemFrete
+        foo.Item("Descricao") = EnumExtensionMethods.GetEnumDescription(ModalidadeFreteEnum.SemFrete)
         ModalidadesFrete.Rows.Add(foo)
     End Sub
 End Class

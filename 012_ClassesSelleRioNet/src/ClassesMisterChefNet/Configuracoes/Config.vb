@@ -791,6 +791,8 @@ Namespace ClassesMisterChefNet.Configuracoes
         Public Shared dtBaseMDB As String
         Public Shared userIdMDB As String
         Public Shared pwdIdMDB As String
+        ' The table in the MDB base that keeps the management-report options (ClassesMDB).
+        Public Const fldMDBConfigRelGeren = "ConfigRelGeren"
         Public Shared ConexaoMDB As String
         Public Shared ProviderMDB As String
         Public Shared ProviderLSMDB As String
@@ -1017,6 +1019,11 @@ Namespace ClassesMisterChefNet.Configuracoes
             UsuarioDadosGECF = LeDadoArquivoIni("Rede GECF", "Usuario", userIdMDB, "C:\Ms\MisterChefNet\Misterchefnet.ini")
             SenhaDadosGECF = claSenhaConexao.GetSenhaConexao(claSenhaConexao.EnuSenhaConexao.Enum_SenhaDadosGECF)
             ConexaoDadosGECF = "data source=" & ServidorDadosGECF & ";database=" & BancoDadosGECF & "; UID=" & UsuarioDadosGECF & "; pwd=" & SenhaDadosGECF & ";Pooling = false;TimeOut=300"
+
+            ' The same connections for the code that reads them through Util.Banco.
+            Util.Banco.redeServer = ConexaoDados : Util.Banco.redeLocal = ConexaoDadosLocal : Util.Banco.redeAccess = ConexaoMDB
+            Util.Banco.nameServer = ServidorDados : Util.Banco.nameOffline = ServidorDadosLocal : Util.Banco.nameAccess = dtSourceMDB
+            Util.Banco.dataServer = BancoDados : Util.Banco.dataOffline = BancoDadosLocal
 
             ' Kept as a string. A missing key gives "0".
             NumOutrosRecebimentos = LeDadoArquivoIni("ECF", "Outros Recebimentos", "0", "C:\Ms\MisterChefNet\Misterchefnet.ini")
