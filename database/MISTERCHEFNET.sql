@@ -2614,7 +2614,9 @@ CREATE TABLE [errosefaznfce] (
 )
 GO
 CREATE TABLE [ErroSefazSAT] (
-[Loja] int NULL
+[Loja] int NULL,
+[CodigoRetorno] varchar(10) NULL,
+[Mensagem] varchar(250) NULL
 )
 GO
 CREATE TABLE [Espera] (
@@ -5430,7 +5432,9 @@ CREATE TABLE [Retorno TEF] (
 )
 GO
 CREATE TABLE [RetornosSAT] (
-[CodigoRetorno] int NULL,
+[CodigoRetorno] varchar(10) NULL,
+[Mensagem] varchar(250) NULL,
+[Observacao] varchar(250) NULL,
 [Erro] bit NULL DEFAULT 0
 )
 GO
