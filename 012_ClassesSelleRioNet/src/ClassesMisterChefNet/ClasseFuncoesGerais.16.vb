@@ -1643,5 +1643,22 @@ Partial Public Class ClasseFuncoesGerais
 #End Region
 
 
+    ''' <summary>
+    ''' Adds what one CF-e of a split sale charged for each item to the item's row (matched by
+    ''' product code, one det per row): the net value, and the discount and surcharge on the item
+    ''' and on the subtotal. Over all the sale's CF-e each row then holds its whole share.
+    ''' </summary>
+    Private Sub RatearDivisaoCupomSat(ByVal RsProd As DataSet, ByVal cFe As Venda.CFe, ByVal GuidVenda As String)
+        Dim usadas As New List(Of DataRow)
+        For Each det As Venda.DetalhamentoProduto In cFe.InfCFe.Detalhes
+            Dim linha As DataRow = RsProd.Tables(0).Rows.Cast(Of DataRow).FirstOrDefault(Function(r) Not usadas.Contains(r) AndAlso r("Código Produto").ToString = det.Produto.CodigoProduto)
+            If linha Is Nothing Then Continue For
+            usadas.Add(linha)
+            linha("ValorLiquido") = C_decCampo(linha("ValorLiquido").ToString) + det.Produto.ValorLiquidoItem
+            linha("Desconto") = C_decCampo(linha("Desconto").ToString) + det.Produto.ValorDescontoSobreItem + det.Produto.ValorRateioDescontoSobreSubtotal
+            linha("Acrescimo") = C_decCampo(linha("Acrescimo").ToString) + det.Produto.ValorAcrescimoSobreItem + det.Produto.ValorRateioAcrescimoSobreSubtotal
+        Next
+    End Sub
+
 End Class
 End Namespace

@@ -954,5 +954,41 @@ Public Class NotaFiscalNFCe
         BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, sqlLocal, Config.TemWEB, True, False)
     End Sub
 
+    ''' <summary>
+    ''' Records the authorized NFC-e as the other fiscal documents are recorded: a log row per
+    ''' item, then the document row with its payments, access key, protocol and the sale's GUID.
+    ''' </summary>
+    Private Sub SalvarDados(nota As NotaFiscalConsumidorEletronicaDTO, guidNFCe As String, protocolo As String, guidVendaGravar As String)
+        Dim dados = nota.DadosNotaFiscalEletronica
+        Dim numero As String = dados.NumeroNotaFiscalEletronica.ToString
+        Dim dataEmissao As Date = If(dados.DataEmissao, Now)
+
+        For i As Integer = 0 To nota.Itens.Count - 1
+            Dim item As ItemNotaFiscalEletronicaDTO = nota.Itens(i)
+            Dim produto As ProdutoDTO = item.Produto
+            Dim tributo As String = m_tributos.FirstOrDefault(Function(t) t.Value.Equals(produto.Tributo)).Key
+            m_comCLS.GravaLogItemECF(Config.ConexaoDadosLocal, False, dados.Serie, 0, numero, numero, i + 1, produto.Codigo,
+                                     produto.Descricao, item.Quantidade, produto.Unidade, produto.PrecoUnitario,
+                                     item.Desconto + item.DescontoRateio, item.Acrescimo + item.AcrescimoRateio, item.ValorTotal, "", tributo,
+                                     "N", 0, 0, 0, 3, 2, Now, dataEmissao, Config.CaixaNumero, ClasseFuncoesGerais.ConfigLoja, False, False, False,
+                                     If(produto.CFOP Is Nothing, "", produto.CFOP.Codigo), produto.CstCsosn, False,
+                                     produto.PisCST, UCase(produto.PISTipoCalculo.ToString), "", produto.PISAliquota, produto.TipoItem,
+                                     produto.CofinsCST, UCase(produto.CofinsTipoCalculo.ToString), "", produto.CofinsAliquota, produto.PercentReducaoBCICMS.ToString,
+                                     "", produto.CSOSN, 0, 0, 0, "", "", guidNFCe, guidVendaGravar)
+        Next
+
+        Dim destinatario As BaseDestinatarioRemetenteDTO = nota.DestinatarioRemetente
+        Dim pago = Function(tipo As TipoFormaPagamentoEnum) nota.Pagamentos.Where(Function(p) p.Tipo = tipo).Sum(Function(p) p.Valor).ToString
+        m_comCLS.logECF(Config.ConexaoDadosLocal, False, dados.Serie, numero, numero, dataEmissao, nota.Totais.SubTotalNota,
+                        nota.Totais.Desconto, "V", nota.Totais.Acrescimo, "V", nota.Totais.TotalNota, "N", 0, "",
+                        If(destinatario Is Nothing, "", destinatario.RazaoSocial), If(destinatario Is Nothing, "", destinatario.CpfCnpj), False,
+                        Now, Config.CaixaNumero, ClasseFuncoesGerais.ConfigLoja, 0, 0, 0, 0, "", False, False,
+                        pago(TipoFormaPagamentoEnum.Dinheiro), pago(TipoFormaPagamentoEnum.Cheque),
+                        CDec(pago(TipoFormaPagamentoEnum.CartaoDeCredito)) + CDec(pago(TipoFormaPagamentoEnum.CartaoDeDebito)),
+                        pago(TipoFormaPagamentoEnum.Ticket), pago(TipoFormaPagamentoEnum.ContraVale), pago(TipoFormaPagamentoEnum.Assinada),
+                        pago(TipoFormaPagamentoEnum.Cortesia), False, False, True, False, "", "", nota.ChaveNFe, "", "", Config.CupomPgto, "", "",
+                        "", "", 0, "", guidNFCe, 0, guidVendaGravar, True, protocolo, nota.Status)
+    End Sub
+
 End Class
 End Namespace
