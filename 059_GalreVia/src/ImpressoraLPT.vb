@@ -81,7 +81,7 @@ Public Module ImpressoraLPT
             End If
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, ex.ToString, False)
+            FTPFlexivel.ComCLS.cErro.GravaLogErro(ex, Nothing, ex.ToString, False)
         End Try
 
     End Function
