@@ -5,12 +5,10 @@ using System.Linq;
 using System.Text;
 using System.Windows.Forms;
 using RenroNex.Extensions;
-using RenroNex.Classes;
 using BellaTo.UI;
 using BellaTo.Enumerator;
 using System.Threading;
 using Controles;
-using Controles.Enumeradores;
 
 namespace BellaTo
 {

@@ -8,7 +8,7 @@ using System.Windows.Forms;
 using RenroNex.Extensions;
 using BellaTo.Enumerator;
 using BellaTo.UI;
-using Win32;
+using Win32 = BellaTo;
 namespace BellaTo
 {
     /// <summary>
