@@ -17,7 +17,7 @@ Module Module1
     Public Servidor As String = ComCLS.CampoRetornoINI("Rede", "Servidor", Config.ConsultaNomePC.Trim, "C:\ms\misterchefnet\misterchefnet.ini")
     Public BancoDados As String = ComCLS.CampoRetornoINI("Rede", "Banco", "MISTERCHEFNET", "C:\ms\misterchefnet\misterchefnet.ini")
     Public Usuario As String = ComCLS.CampoRetornoINI("Rede", "Usuario", "sa", "C:\ms\misterchefnet\misterchefnet.ini")
-    Public Senha As String = ClassesMisterChefNet.claSenhaConexao.GetSenhaConexao(ClassesMisterChefNet.claSenhaConexao.EnuSenhaConexao.senhaSA)
+    Public Senha As String = ClassesMisterChefNet.claSenhaConexao.GetSenhaConexao(ClassesMisterChefNet.claSenhaConexao.EnuSenhaConexao.Enum_SenhaDados)
     Public ConexaoFuncoesDados As String = Config.ConexaoDados
     Public BancoDadosLocal As String = ComCLS.CampoRetornoINI("Rede Local", "Banco", "MISTERCHEFNET", "C:\ms\misterchefnet\misterchefnet.ini")
     ''' <summary>
@@ -29,7 +29,7 @@ Module Module1
 
     Public ServidorLocal As String = ComCLS.CampoRetornoINI("Rede Local", "Servidor", Config.ConsultaNomePC.Trim, "C:\ms\misterchefnet\misterchefnet.ini")
     Public UsuarioLocal As String = ComCLS.CampoRetornoINI("Rede Local", "Usuario", "sa", "C:\ms\misterchefnet\misterchefnet.ini")
-    Public SenhaLocal As String = ClassesMisterChefNet.claSenhaConexao.GetSenhaConexao(ClassesMisterChefNet.claSenhaConexao.EnuSenhaConexao.senhaNET)
+    Public SenhaLocal As String = ClassesMisterChefNet.claSenhaConexao.GetSenhaConexao(ClassesMisterChefNet.claSenhaConexao.EnuSenhaConexao.Enum_SenhaDadosLocal)
     Public ConexaoFuncoesDadosLocal As String = Config.ConexaoDadosLocal
 
     Function AtribuiLicenca(ByVal CampoRetorno As String) As Boolean
