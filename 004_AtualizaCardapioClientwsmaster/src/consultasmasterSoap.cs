@@ -1,5 +1,6 @@
 namespace AtualizaCardapio.Client.ws_master {
     using System.Data;
+    using AtualizaCardapio.ws_master;
     
     
     [System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")]

@@ -88,7 +88,7 @@ namespace Classes
             this.instanciaDadosRemoto = IniFileManager.ReadString(path, "Rede", "Instancia");
             this.usuarioDadosRemoto = IniFileManager.ReadString(path, "Rede", "Usuario");
             this.bancoDados = IniFileManager.ReadString(path, "Rede", "Banco");
-            this.senhaDadosRemoto = AtualizaCardapioUtil.claSenhaConexao.GetSenhaConexao(AtualizaCardapioUtil.claSenhaConexao.EnuSenhaConexao.ModemRemotoSenha);
+            this.senhaDadosRemoto = ClassesMisterChefNet.claSenhaConexao.GetSenhaConexao(ClassesMisterChefNet.claSenhaConexao.EnuSenhaConexao.Enum_SenhaDados);
 
             this.strConexaoDadosRemoto = @"data source="+this.servidorBancoDadosRemoto+";database="+this.bancoDados+"; UID="+this.usuarioDadosRemoto+"; pwd="+this.senhaDadosRemoto+";Pooling = false; ";
             this.strConexaoDadosMaster = @"data source="+this.servidorBancoDadosRemoto+";database=master; UID="+this.usuarioDadosRemoto+"; pwd="+this.senhaDadosRemoto+";Pooling = false;";
@@ -109,7 +109,7 @@ namespace Classes
             this.instanciaDadosLocal = IniFileManager.ReadString(path, "Rede Local", "Instancia");
             this.bancoDadosLocal = IniFileManager.ReadString(path, "Rede Local", "Instancia");
             this.usuarioDadosLocal = IniFileManager.ReadString(path, "Rede Local", "Usuario");
-            this.senhaDadosLocal = AtualizaCardapioUtil.claSenhaConexao.GetSenhaConexao(AtualizaCardapioUtil.claSenhaConexao.EnuSenhaConexao.ModemLocalSenha);
+            this.senhaDadosLocal = ClassesMisterChefNet.claSenhaConexao.GetSenhaConexao(ClassesMisterChefNet.claSenhaConexao.EnuSenhaConexao.Enum_SenhaDadosLocal);
             this.conexaoDadosLocal = @"data source=" + this.servidorDadosLocal + ";database=SELLERIONET; UID=" + this.usuarioDadosLocal + "; pwd=" + this.senhaDadosLocal + ";Pooling = false;";
             this.conexaoDadosLocalMaster = @"data source=" + this.servidorDadosLocal + ";database=master; UID=" + this.usuarioDadosLocal + "; pwd=" + this.senhaDadosLocal + ";Pooling = false;";
 
@@ -123,7 +123,7 @@ namespace Classes
             this.dtInstanciaMDB = IniFileManager.ReadString(path, "Rede MDB", "Instancia");
             this.dtBaseMDB = IniFileManager.ReadString(path, "Rede MDB", "Banco");
             this.userIdMDB = IniFileManager.ReadString(path, "Rede MDB", "Usuario");
-            this.pwdIdMDB = AtualizaCardapioUtil.claSenhaConexao.GetSenhaConexao(AtualizaCardapioUtil.claSenhaConexao.EnuSenhaConexao.ModemMDBSenha);
+            this.pwdIdMDB = ClassesMisterChefNet.claSenhaConexao.GetSenhaConexao(ClassesMisterChefNet.claSenhaConexao.EnuSenhaConexao.Enum_pwdIdMDB);
             this.conexaoMDB = "data source=" + this.dtSourceMDB + ";database=" + this.dtBaseMDB + "; UID=" + this.userIdMDB + "; pwd=" + this.pwdIdMDB + ";Pooling = false;";
             this.ConexaoMDBMaster = "data source=" + this.dtSourceMDB + ";database=master; UID=" + this.userIdMDB + "; pwd=" + this.pwdIdMDB + ";Pooling = false;";
             if (this.dtInstanciaMDB.Length > 0)

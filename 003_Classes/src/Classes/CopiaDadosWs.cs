@@ -1,6 +1,5 @@
 #region [using]
 
-using SolrimexMapperUtil;
 using System;
 using System.Collections.Generic;
 using System.Configuration;

@@ -113,11 +113,11 @@ namespace Classes
         public static void EnviaEmailSuporte(string versaoCardapio, string status, string tempoProcessamento, string lojas)
         {
             StringBuilder corpoEmail = new StringBuilder();
-            corpoEmail.Append(string.Format("<font face='verdana' size='2'>Uma loja acabou de efetuar a atualização do cardápio<br><br>Confira as informações da loja abaixo:<br><br>CNPJ: {0}<br>",Parametros._licencaSelleRio.cnpj));
-            corpoEmail.Append(string.Format("Razão Social: {0}<br>", Parametros._licencaSelleRio.razaoSocial));
-            corpoEmail.Append(string.Format("Nome Fantasia: {0}<br>", Parametros._licencaSelleRio.nomeFantasia));
-            corpoEmail.Append(string.Format("Licença: {0}<br>", Parametros._licencaSelleRio.licenca));
-            corpoEmail.Append(string.Format("PC: {0}<br>", Parametros._licencaSelleRio.versaoPCSelleRio));
+            corpoEmail.Append(string.Format("<font face='verdana' size='2'>Uma loja acabou de efetuar a atualização do cardápio<br><br>Confira as informações da loja abaixo:<br><br>CNPJ: {0}<br>",Parametros._licencaMisterChef.cnpj));
+            corpoEmail.Append(string.Format("Razão Social: {0}<br>", Parametros._licencaMisterChef.razaoSocial));
+            corpoEmail.Append(string.Format("Nome Fantasia: {0}<br>", Parametros._licencaMisterChef.nomeFantasia));
+            corpoEmail.Append(string.Format("Licença: {0}<br>", Parametros._licencaMisterChef.licenca));
+            corpoEmail.Append(string.Format("PC: {0}<br>", Parametros._licencaMisterChef.versaoPCMisterChef));
             corpoEmail.Append(string.Format("Data Atualização: {0}<br>", DateTime.Now.ToString()));
             corpoEmail.Append(string.Format("Versão Cardápio: {0}<br>", versaoCardapio));
             corpoEmail.Append(string.Format("Loja(s): {0}<br>", lojas));

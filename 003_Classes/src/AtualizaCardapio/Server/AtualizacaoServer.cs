@@ -4,7 +4,7 @@ using System.Windows.Forms;
 using System.IO;
 using System.Xml.Serialization;
 using Classes;
-using AtualizaCardapio.Common;
+using Common;
 using System.Data;
 using System.Threading;
 using System.Xml.Linq;

@@ -94,7 +94,6 @@ namespace AtualizaCardapio.ws_master {
         
         [System.ServiceModel.OperationContractAttribute(Action="http://tempuri.org/ServicoMaster/consultasmaster/UploadFile", ReplyAction="*")]
         [System.ServiceModel.XmlSerializerFormatAttribute(SupportFaults=true)]
-        [return: System.ServiceModel.MessageBodyMemberAttribute(Namespace="http://tempuri.org/ServicoMaster/consultasmaster", Order=0)]
         [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)]
         AtualizaCardapio.ws_master.UploadFileResponse UploadFile(AtualizaCardapio.ws_master.UploadFileRequest request);
         
