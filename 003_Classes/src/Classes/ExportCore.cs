@@ -82,7 +82,7 @@ namespace Classes
 
             return new LicencaMisterChef()
             {
-                licenca = licenca,
+                licenca = Campo(licenca, 1, 10),
                 configLicenca = Campo(licenca, 1, 10),
                 configTerminal = (Convert.ToDouble("0" + Campo(licenca, 11, 2)) + 31).ToString(),
                 razaoSocial = Campo(licenca, 31, 100),
