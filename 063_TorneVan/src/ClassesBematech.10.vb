@@ -54,7 +54,7 @@ Partial Public Class ClassesBematech
         End Try
     End Function
 
-    Public Function BematechRetornoECF(ByVal arzExibe As Boolean) As String
+    Public Function BematechRetornoECF(Optional ByVal arzExibe As Boolean = True) As String
 
         ' Early exits return Nullo unless a message was assigned first.
         BematechRetornoECF = Nullo

@@ -11,7 +11,7 @@ Partial Public Class ClassesBematech
 #Region " Procedimentos Internos '' NÃO MEXER !!!! OBRIGATÓRIO VIA SAT "
     ' Procedimento responsável por definir o espaço alocado para texto de retorno
     ' Limpar valor de retorno de erro
-    Private Sub frmClear(ByVal Tamanho As Integer)
+    Private Sub frmClear(Optional ByVal Tamanho As Integer = -1)
         ' A size other than -1 gives a fresh reply buffer of that many spaces, e.g. Tamanho = 4
         ' gives "    " and 0 gives "". A size of -1 instead restores the fixed reply text. The
         ' error text is cleared in both branches before the reply buffer is touched.

@@ -313,14 +313,14 @@ Partial Public Class ClassesBematech
     ''' </summary>
     Public Function BematechVerificaJaHouveReducaoZNoDia() As Boolean
 
-        Dim flag As FlagsFiscais
+        Dim flag As BematechFlagsFiscais
         Dim valor As Short
 
         Dim ret = BemaFI32.Bematech_FI_FlagsFiscais(valor)
 
         flag = valor
 
-        Return flag.HasFlag(FlagsFiscais.JaHouveReducaoZNoDia)
+        Return flag.HasFlag(BematechFlagsFiscais.JaHouveReducaoZNoDia)
     End Function
 
     ''' <summary>

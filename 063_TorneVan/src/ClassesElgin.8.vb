@@ -163,8 +163,8 @@ Partial Public Class ClassesElgin
     Public Function ElginVerificaJaHouveReducaoZNoDia() As Boolean
         Dim flags As Short
         Dim rc = Elgin_FlagsFiscais(flags)
-        Dim f As FlagsFiscais = flags
-        Return f.HasFlag(FlagsFiscais.JaHouveReducaoZNoDia)
+        Dim f As BematechFlagsFiscais = flags
+        Return f.HasFlag(BematechFlagsFiscais.JaHouveReducaoZNoDia)
     End Function
     Public Function ElginCarregaFormasPagamento() As List(Of FormasPagamentoEcf)
         Try

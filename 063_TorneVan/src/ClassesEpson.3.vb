@@ -122,7 +122,7 @@ Partial Module ClassesEpson
     ''' -1 restores the fixed reply text. Any other size fills EpsonRetornoTexto with that many
     ''' spaces so it can serve as the output buffer of the next DLL call.
     ''' </summary>
-    Private Sub frmClear(ByVal Tamanho As Int32)
+    Private Sub frmClear(Optional ByVal Tamanho As Int32 = -1)
         Try
             If Tamanho = -1 Then
                 EpsonRetornoErro = ""

@@ -44,7 +44,7 @@ Partial Module ClassesEpson
             End If
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
         Return retorno
     End Function
@@ -77,7 +77,7 @@ Partial Module ClassesEpson
             End Select
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
 
         Return retorno
@@ -132,7 +132,7 @@ Partial Module ClassesEpson
 
         Catch ex As Exception
             KeyBloqueado(False)
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
         Return Retorno
     End Function
@@ -181,7 +181,7 @@ Partial Module ClassesEpson
 
                     If Trim(EpsonRetornoTexto) <> "" Then
 
-                        Texto = GeraTextoECFSeguranca(Trim(Replace(EpsonRetornoTexto, vbNullChar, "")), ValorBruto, Config.paf_md5ArqTexto)
+                        Texto = ComCLS.GeraTextoECFSeguranca(Trim(Replace(EpsonRetornoTexto, vbNullChar, "")), ValorBruto, Config.paf_md5ArqTexto)
 
                     Else
                         retorno = False
@@ -199,7 +199,7 @@ Partial Module ClassesEpson
                         Exit Try
                     End If
 
-                    If Not WriteFileIO(Config.arqECFseg, Texto, True) Then
+                    If Not ComCLS.WriteFileIO(Config.arqECFseg, Texto, True) Then
                         retorno = False
                         Exit Try
                     End If
@@ -216,7 +216,7 @@ Partial Module ClassesEpson
             retorno = True
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
         Return retorno
 
@@ -251,7 +251,7 @@ Partial Module ClassesEpson
 
         Catch ex As Exception
             KeyBloqueado(False)
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
         Return Retorno
 
@@ -288,7 +288,7 @@ Partial Module ClassesEpson
             End If
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
 
         Return retorno
@@ -341,7 +341,7 @@ Partial Module ClassesEpson
             retorno = True
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
 
         Return retorno
@@ -377,7 +377,7 @@ Partial Module ClassesEpson
             End If
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
 
         Return retorno
@@ -405,7 +405,7 @@ Partial Module ClassesEpson
             Loop
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
     End Sub
 
@@ -434,7 +434,7 @@ Partial Module ClassesEpson
             retorno = True
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
 
         Return retorno
@@ -466,7 +466,7 @@ Partial Module ClassesEpson
             retorno = True
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
 
         Return retorno
@@ -510,7 +510,7 @@ Partial Module ClassesEpson
             retorno = True
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
 
         Return retorno
@@ -610,7 +610,7 @@ Partial Module ClassesEpson
 
         Catch ex As Exception
             KeyBloqueado(False)
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
 
         Return retorno
@@ -641,7 +641,7 @@ Partial Module ClassesEpson
             retorno = True
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
 
         Return retorno
@@ -682,7 +682,7 @@ Partial Module ClassesEpson
             retorno = True
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
 
         Return retorno
@@ -716,7 +716,7 @@ Partial Module ClassesEpson
             retorno = True
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
 
         Return retorno

@@ -28,8 +28,8 @@ Partial Module ClassesEpson
             vias = 1
             Linha = 1
             Linha1 = 1
-            Corte = ReadConfig("TEF Padrao", "Corte", "0", "C:\ms\misterchefnet\misterchefnet.ini")
-            vias = ReadConfig("TEF Padrao", "Vias", "1", "C:\ms\misterchefnet\misterchefnet.ini")
+            Corte = ComCLS.ReadConfig("TEF Padrao", "Corte", "0", "C:\ms\misterchefnet\misterchefnet.ini")
+            vias = ComCLS.ReadConfig("TEF Padrao", "Vias", "1", "C:\ms\misterchefnet\misterchefnet.ini")
             cont1 = 0
             cont2 = 1
             tam = Mid$(LinhaCorte, cont2, InStr(Mid$(Texto, cont2), ",") - 1)
@@ -83,7 +83,7 @@ Partial Module ClassesEpson
                 End If
             Loop
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         Finally
             ' Set in Finally so Numerolinhas holds the count reached so far even when an exception
             ' is logged.
@@ -119,15 +119,15 @@ Partial Module ClassesEpson
             Dim Corte, LinhaCorte As String
             Dim homologando As Short
 
-            Dim Tipo_TEF As String = CampoRetornoINI("TEF Padrao", "Aplicativo", "tef_dial.exe", "C:\ms\misterchefnet\misterchefnet.ini")
-            homologando = ReadConfig("TEF Padrao", "Homologando", "0", "C:\ms\misterchefnet\misterchefnet.ini")
+            Dim Tipo_TEF As String = ComCLS.CampoRetornoINI("TEF Padrao", "Aplicativo", "tef_dial.exe", "C:\ms\misterchefnet\misterchefnet.ini")
+            homologando = ComCLS.ReadConfig("TEF Padrao", "Homologando", "0", "C:\ms\misterchefnet\misterchefnet.ini")
 
             PosBuffer = 0
             Texto = ""
             LinCorte = 0
             campoAux = 1
 
-            Aplicativo = ReadConfig("TEF Padrao", "Aplicativo", "tef_dial", "C:\ms\misterchefnet\misterchefnet.ini")
+            Aplicativo = ComCLS.ReadConfig("TEF Padrao", "Aplicativo", "tef_dial", "C:\ms\misterchefnet\misterchefnet.ini")
             TefSitef = False
             LinhaCorte = ""
             ' SiTef and IntegradorTEF-IP are recognised by the configured application name, not
@@ -188,7 +188,7 @@ Partial Module ClassesEpson
 
             ' If Gerencial.txt cannot be written the function returns False while the linked
             ' voucher is still open.
-            If Not WriteFileIO(ArqGerencial, Texto, True) Then Exit Function
+            If Not ComCLS.WriteFileIO(ArqGerencial, Texto, True) Then Exit Function
 
             gera = False
 
@@ -231,7 +231,7 @@ Partial Module ClassesEpson
 
             EpsonImprimeTEFECF = True
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
     End Function
 
@@ -286,7 +286,7 @@ Partial Module ClassesEpson
                 End If
             Next
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
         Return lines
     End Function
@@ -333,7 +333,7 @@ Partial Module ClassesEpson
                 End If
             End If
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
     End Sub
 
@@ -371,7 +371,7 @@ Partial Module ClassesEpson
             End If
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
     End Sub
 
@@ -397,7 +397,7 @@ Partial Module ClassesEpson
 
             PosBuffer = 0
 
-            Aplicativo = ReadConfig("TEF Padrao", "Aplicativo", "tef_dial", "C:\ms\misterchefnet\misterchefnet.ini")
+            Aplicativo = ComCLS.ReadConfig("TEF Padrao", "Aplicativo", "tef_dial", "C:\ms\misterchefnet\misterchefnet.ini")
             TefSitef = False
             LinhaCorte = ""
             If InStr(UCase(Aplicativo), "SITEF") > 0 Or InStr(UCase(Aplicativo), "INTEGRADORTEF-IP.EXE") > 0 Then
@@ -430,7 +430,7 @@ Partial Module ClassesEpson
                     ArqGerencial = "C:\Ms\Misterchefnet\Gerencial.txt"
                     ' The old file is deleted first so that WriteFileIO writes only this receipt.
                     If System.IO.File.Exists(ArqGerencial) Then Kill(ArqGerencial)
-                    If WriteFileIO(ArqGerencial, cupomADM, True) Then
+                    If ComCLS.WriteFileIO(ArqGerencial, cupomADM, True) Then
                         textoCampo(1).row = ""
                     Else
 
@@ -480,7 +480,7 @@ Partial Module ClassesEpson
             ' the printer.
             EpsonFechaRelatorioGerencialECF(True)
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
     End Function
 
@@ -508,7 +508,7 @@ Partial Module ClassesEpson
             If Not EpsonAbreCupomVinculadoECF(ModeloCV, ValorTicket, "") Then
                 Exit Function
             End If
-            If Not EpsonImprimeTextoVinculadoECF("<AL>" + "Contra-Vale: " + FormataPreco(ValorCV)) Then
+            If Not EpsonImprimeTextoVinculadoECF("<AL>" + "Contra-Vale: " + ComCLS.FormataPreco(ValorCV)) Then
                 Exit Function
             End If
             ' The result depends only on whether the voucher closes. Earlier failures return False
@@ -519,7 +519,7 @@ Partial Module ClassesEpson
                 EpsonImprimeValeECF = False
             End If
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
     End Function
 
@@ -547,7 +547,7 @@ Partial Module ClassesEpson
 
             EpsonLeituraXECF = True
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
     End Function
 
@@ -671,7 +671,7 @@ reLeZ:
 
             EpsonReducaoZECF = True
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
 
     End Function
@@ -747,7 +747,7 @@ reLeZ:
             EpsonTotalizaECF = True
 
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Nothing, "", True)
+            ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
     End Function
 

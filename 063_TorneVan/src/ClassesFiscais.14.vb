@@ -36,7 +36,7 @@ Partial Public Class ClassesFiscais
         resultado = String.Empty
         ' One shared Bematech driver instance is reused across calls rather than a new one per
         ' request.
-        ecfBema = Singleton(Of ECF.Bematech.ClassesBematech).Instance
+        ecfBema = Singleton(Of ClassesBematech).Instance
 
         Try
 
@@ -237,7 +237,7 @@ Partial Public Class ClassesFiscais
 
         End Select
 
-        ecfBema = Singleton(Of ECF.Bematech.ClassesBematech).Instance
+        ecfBema = Singleton(Of ClassesBematech).Instance
 
         Try
 

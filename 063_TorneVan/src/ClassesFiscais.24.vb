@@ -6,6 +6,7 @@ Imports Util.Conversoes.Converters
 #End Region
 
 Partial Public Class ClassesFiscais
+    Inherits ClasseFuncoesGerais
 
 #Region "Métodos Públicos"
 

@@ -200,7 +200,7 @@ Partial Public Class ClassesFiscais
     ''' G-ECF and unlisted models return Nothing, not an empty string. Errors are logged together
     ''' with the last reduction data, and Nothing is returned.
     ''' </summary>
-    Public Function ValorBrutoECF(ByVal ModeloECF As String, ByVal strDadosUltimaReducao As String, ByVal TemVB As Boolean) As String
+    Public Function ValorBrutoECF(ByVal ModeloECF As String, ByVal strDadosUltimaReducao As String, Optional ByVal TemVB As Boolean = False) As String
 
         Try
 

@@ -85,7 +85,7 @@ Partial Public Class ClassesFiscais
     ''' RetornoErro holds the driver's error; on True, RetornoTexto holds the driver's output.
     ''' Models with an empty branch make no printer call and return True.
     ''' </summary>
-    Public Function RetornaDadosUltimaZ(ByVal ModeloECF As String, ByVal Caixa As String, ByVal Loja As String, ByVal ConnR As String, ByVal ConnL As String, ByVal hrEmissao As String, ByVal ComBD As Boolean, ByVal SerieECF As String, ByVal NumeroECF As String) As Boolean
+    Public Function RetornaDadosUltimaZ(ByVal ModeloECF As String, ByVal Caixa As String, Optional ByVal Loja As String = "", Optional ByVal ConnR As String = "", Optional ByVal ConnL As String = "", Optional ByVal hrEmissao As String = "", Optional ByVal ComBD As Boolean = False, Optional ByVal SerieECF As String = "", Optional ByVal NumeroECF As String = "") As Boolean
         RetornaDadosUltimaZ = True
 
         frmClear("")

@@ -169,7 +169,7 @@ Partial Module ClassesSweda
         iRET = ECF_FlagsFiscais(FlagsFiscal)
         ' The flag word is tested as a bit set, so other flags set alongside it do not change the
         ' result.
-        If CType(FlagsFiscal, FlagsFiscais).HasFlag(FlagsFiscais.JaHouveReducaoZNoDia) Then
+        If CType(FlagsFiscal, BematechFlagsFiscais).HasFlag(BematechFlagsFiscais.JaHouveReducaoZNoDia) Then
             Return True
         Else
             Return False

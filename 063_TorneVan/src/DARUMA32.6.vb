@@ -19,7 +19,6 @@ Partial Module DARUMA32
 
 #Region "Módulo com funções de atendimento ao ECF Daruma 2100 e Daruma 320"
 
-    Public Declare Sub Sleep Lib "Kernel32" (ByVal dwMilliseconds As Integer)
 
 
     '----------------------------------------------------------------------------------

@@ -3,7 +3,6 @@ Imports System.Runtime.InteropServices
 Imports System.Drawing.Color
 
 Module DARUMA_FW
-    Public Declare Function rRetornarInformacao_ECF_Daruma Lib "DarumaFrameWork.dll" (ByVal pIndice As String, ByRef pInfo As String) As Int32
     Private DarumaTextoGerencial As String
     Private DarumaRetornoErro As String = ""
     Private DarumaRetornoTextoFixo As String = Space(3000)

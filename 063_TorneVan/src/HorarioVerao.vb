@@ -627,14 +627,14 @@ Public Class HorarioVerao
     ''' Reads the fiscal status word and tests the FlagsFiscais.HorarioDeVeraoHabilitado bit.
     ''' </summary>
     Private Shared Function BematechVerificaSeEstaEmHorarioDeVerao() As Boolean
-        Dim xStatus As New FlagsFiscais
+        Dim xStatus As New BematechFlagsFiscais
 
         Dim st1 As Short
         Dim iRetorno As Integer
         iRetorno = Bematech_FI_FlagsFiscais(st1)
 
         xStatus = st1
-        Return xStatus.HasFlag(FlagsFiscais.HorarioDeVeraoHabilitado)
+        Return xStatus.HasFlag(BematechFlagsFiscais.HorarioDeVeraoHabilitado)
     End Function
 
     ''' <summary>
