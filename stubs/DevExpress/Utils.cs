@@ -11,7 +11,27 @@ namespace DevExpress.Utils
     public enum HorzAlignment { Default, Near, Center, Far }
     public enum VertAlignment { Default, Top, Center, Bottom }
     public enum WordWrap { Default, Wrap, NoWrap }
+    public enum Trimming { Default, None, Character, Word, EllipsisCharacter, EllipsisWord, EllipsisPath }
     public enum FormatType { None, Numeric, DateTime, Custom }
+    public enum DefaultBoolean { True, False, Default }
+    public enum ToolTipIconType { None, Application, Asterisk, Error, Exclamation, Hand, Information, Question, Warning, WindLogo }
+
+    public class KeyShortcut
+    {
+        public KeyShortcut(Keys key) { Key = key; }
+        public Keys Key { get; }
+    }
+
+    public class ToolTipController : System.ComponentModel.Component
+    {
+        readonly ToolTip tip = new ToolTip();
+        public ToolTipController() { }
+        public ToolTipController(System.ComponentModel.IContainer container) { container.Add(this); }
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public AppearanceObject AppearanceTitle { get; } = new AppearanceObject();
+        public void SetTitle(Control control, string title) => tip.ToolTipTitle = title;
+        public void SetToolTip(Control control, string text) => tip.SetToolTip(control, text);
+    }
 
     public class DxCollection<T> : Collection<T>
     {
@@ -29,19 +49,21 @@ namespace DevExpress.Utils
     public class AppearanceOptions
     {
         internal Action Changed;
-        readonly bool[] use = new bool[5];
+        readonly bool[] use = new bool[6];
         void Set(int i, bool v) { use[i] = v; Changed?.Invoke(); }
         public bool UseBackColor { get => use[0]; set => Set(0, value); }
         public bool UseBorderColor { get => use[1]; set => Set(1, value); }
         public bool UseFont { get => use[2]; set => Set(2, value); }
         public bool UseForeColor { get => use[3]; set => Set(3, value); }
         public bool UseTextOptions { get => use[4]; set => Set(4, value); }
+        public bool UseImage { get => use[5]; set => Set(5, value); }
     }
 
     public class TextOptions
     {
         internal Action Changed;
         HorzAlignment h; VertAlignment v; WordWrap w;
+        public Trimming Trimming { get; set; }
         public HorzAlignment HAlignment { get => h; set { h = value; Changed?.Invoke(); } }
         public VertAlignment VAlignment { get => v; set { v = value; Changed?.Invoke(); } }
         public WordWrap WordWrap { get => w; set { w = value; Changed?.Invoke(); } }
@@ -80,6 +102,27 @@ namespace DevExpress.Utils
         public Color ForeColor { get => fore; set { fore = value; OnChanged(); } }
         public Font Font { get => font; set { font = value; OnChanged(); } }
         public LinearGradientMode GradientMode { get => mode; set { mode = value; OnChanged(); } }
+        public Image Image { get; set; }
+        public object ImageList { get; set; }
+        public int ImageIndex { get; set; } = -1;
+        public int PressedImageIndex { get; set; } = -1;
+        public ContentAlignment ImageAlign { get; set; }
+
+        public void Assign(AppearanceDefault d)
+        {
+            if (!d.ForeColor.IsEmpty) { fore = d.ForeColor; Options.UseForeColor = true; }
+            if (!d.BackColor.IsEmpty) { back = d.BackColor; back2 = d.BackColor2; mode = d.GradientMode; Options.UseBackColor = true; }
+            if (!d.BorderColor.IsEmpty) { border = d.BorderColor; Options.UseBorderColor = true; }
+            if (d.Font != null) { font = d.Font; Options.UseFont = true; }
+            OnChanged();
+        }
+        public void Assign(AppearanceObject a)
+        {
+            back = a.back; back2 = a.back2; border = a.border; fore = a.fore; font = a.font; mode = a.mode;
+            Options.UseBackColor = a.Options.UseBackColor; Options.UseForeColor = a.Options.UseForeColor;
+            Options.UseFont = a.Options.UseFont; Options.UseBorderColor = a.Options.UseBorderColor;
+            OnChanged();
+        }
         void OnChanged() => Changed?.Invoke(this, EventArgs.Empty);
 
         // Puts the settings in use on the control's own properties.
@@ -100,5 +143,30 @@ namespace DevExpress.Utils
             else
                 using (var b = new SolidBrush(color)) g.FillRectangle(b, r);
         }
+    }
+}
+
+namespace DevExpress.Utils
+{
+    public class SerializableAppearanceObject : AppearanceObject { }
+
+    public class AppearanceDefault
+    {
+        public AppearanceDefault() { }
+        public AppearanceDefault(Color foreColor, Color backColor) { ForeColor = foreColor; BackColor = backColor; }
+        public AppearanceDefault(Color foreColor, Color backColor, Font font) : this(foreColor, backColor) { Font = font; }
+        public AppearanceDefault(Color foreColor, Color backColor, Color borderColor, Color backColor2, LinearGradientMode gradientMode)
+            : this(foreColor, backColor) { BorderColor = borderColor; BackColor2 = backColor2; GradientMode = gradientMode; }
+        public Color ForeColor { get; set; }
+        public Color BackColor { get; set; }
+        public Color BackColor2 { get; set; }
+        public Color BorderColor { get; set; }
+        public Font Font { get; set; }
+        public LinearGradientMode GradientMode { get; set; }
+    }
+
+    public static class AppearanceHelper
+    {
+        public static void Apply(AppearanceObject appearance, AppearanceDefault info) => appearance.Assign(info);
     }
 }
