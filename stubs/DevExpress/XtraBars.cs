@@ -4,6 +4,7 @@
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
+using System.Drawing;
 using System.Linq;
 using System.Windows.Forms;
 using DevExpress.Utils;
@@ -14,6 +15,8 @@ namespace DevExpress.XtraBars
     public enum BarItemPaintStyle { Standard, Caption, CaptionInMenu, CaptionGlyph }
     public enum BarItemLinkAlignment { Default, Left, Right, Far }
     public enum BarDockStyle { None, Left, Top, Right, Bottom, Standalone }
+    public enum BarLinkUserDefines { None, Caption, PaintStyle, Width }
+    public enum BarItemEventFireMode { Default, Immediate, Postponed }
     [Flags] public enum BarCanDockStyle { None = 0, Floating = 1, Left = 2, Top = 4, Right = 8, Bottom = 16, Standalone = 32, All = 63 }
 
     public class StateAppearances
@@ -28,6 +31,7 @@ namespace DevExpress.XtraBars
     {
         public StateAppearances AppearanceMenu { get; } = new StateAppearances();
         public AppearanceObject SideStrip { get; } = new AppearanceObject();
+        public AppearanceObject MenuBar { get; } = new AppearanceObject();
     }
 
     public class BarOptions
@@ -41,6 +45,9 @@ namespace DevExpress.XtraBars
     public class BarShortcut
     {
         public BarShortcut(Keys key) { Key = key; }
+        public BarShortcut(Shortcut shortcut) : this((Keys)shortcut) { }
+        public BarShortcut(BarShortcut shortcut) : this(shortcut?.Key ?? Keys.None) { }
+        public static BarShortcut Empty => new BarShortcut(Keys.None);
         public Keys Key { get; }
     }
 
@@ -48,10 +55,17 @@ namespace DevExpress.XtraBars
     {
         public LinkPersistInfo(BarItem item) : this(item, false) { }
         public LinkPersistInfo(BarItem item, bool beginGroup) { Item = item; BeginGroup = beginGroup; }
+        public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, BarItemPaintStyle paintStyle) : this(item) { UserPaintStyle = paintStyle; }
+        public LinkPersistInfo(BarLinkUserDefines userDefine, bool visible, BarItem item, bool beginGroup) : this(item, beginGroup) { Visible = visible; }
+        public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string caption, bool beginGroup, bool visible, bool mostRecentlyUsed, int width, object keyTip, BarItemPaintStyle paintStyle)
+            : this(item, beginGroup) { Visible = visible; UserPaintStyle = paintStyle; }
+        public bool Visible { get; } = true;
+        public BarItemPaintStyle UserPaintStyle { get; }
         public BarItem Item { get; }
         public bool BeginGroup { get; }
         internal void AddTo(ToolStripItemCollection items, bool inMenu)
         {
+            if (!Visible) return;
             if (BeginGroup && items.Count > 0) items.Add(new ToolStripSeparator());
             items.Add(Item.NewMenu(inMenu));
         }
@@ -98,6 +112,12 @@ namespace DevExpress.XtraBars
         public BarShortcut ItemShortcut { get => shortcut; set { shortcut = value; Sync(); } }
         public BarItemPaintStyle PaintStyle { get => paintStyle; set { paintStyle = value; Sync(); } }
         public BarItemLinkAlignment Alignment { get => alignment; set { alignment = value; Sync(); } }
+        public int ImageIndexDisabled { get; set; } = -1;
+        public bool CloseSubMenuOnClick { get; set; } = true;
+        public string ShortcutKeyDisplayString { get; set; } = "";
+        public BarItemEventFireMode ItemClickFireMode { get; set; }
+        public DevExpress.XtraEditors.Controls.BorderStyles Border { get; set; }
+        public Shortcut ShortCut { get => (Shortcut)(shortcut?.Key ?? Keys.None); set => ItemShortcut = new BarShortcut((Keys)value); }
         public event ItemClickEventHandler ItemClick;
 
         public void PerformClick() => ItemClick?.Invoke(this, new ItemClickEventArgs(this, new BarItemLink(this)));
@@ -140,6 +160,44 @@ namespace DevExpress.XtraBars
     }
 
     public class BarButtonItem : BarItem { }
+
+    public class BarStaticItem : BarItem
+    {
+        public StringAlignment TextAlignment { get; set; }
+        public bool AutoSize { get; set; } = true;
+        public int Width { get; set; }
+    }
+
+    public class BarLinkContainerItem : BarSubItem { }
+
+    // A popup menu shown under the control it is set on (BarManager.SetPopupContextMenu) or where ShowPopup says.
+    public class PopupMenu : Component, ISupportInitialize
+    {
+        public PopupMenu() { LinksPersistInfo.Added = l => l.AddTo(Menu.Items, true); }
+        public PopupMenu(IContainer container) : this() { container.Add(this); }
+        internal readonly ContextMenuStrip Menu = new ContextMenuStrip();
+        public BarManager Manager { get; set; }
+        public string Name { get; set; } = "";
+        public DxCollection<LinkPersistInfo> LinksPersistInfo { get; } = new DxCollection<LinkPersistInfo>();
+        public MenuAppearance MenuAppearance { get; } = new MenuAppearance();
+        public void ShowPopup(System.Drawing.Point p) => Menu.Show(p);
+        public void HidePopup() => Menu.Close();
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public class BarAndDockingController : Component, ISupportInitialize
+    {
+        public BarAndDockingController() { }
+        public BarAndDockingController(IContainer container) { container.Add(this); }
+        public BarAppearances AppearancesBar { get; } = new BarAppearances();
+        public BarProperties PropertiesBar { get; } = new BarProperties();
+        public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+    public class BarAppearances { public System.Drawing.Font ItemsFont { get; set; } }
+    public class BarProperties { public bool AllowLinkLighting { get; set; } = true; }
 
     public class BarSubItem : BarItem
     {
@@ -196,6 +254,11 @@ namespace DevExpress.XtraBars
         public object LargeImages { get; set; }
         public int MaxItemId { get; set; }
         public bool AllowShowToolbarsPopup { get; set; } = true;
+        public System.Drawing.Font DockWindowTabFont { get; set; }
+        public bool ShowCloseButton { get; set; }
+        public BarAndDockingController Controller { get; set; }
+        public DevExpress.XtraEditors.Repository.RepositoryItemCollection RepositoryItems { get; } = new DevExpress.XtraEditors.Repository.RepositoryItemCollection();
+        public void SetPopupContextMenu(Control control, PopupMenu menu) { menu.Manager = this; control.ContextMenuStrip = menu.Menu; }
         public object Images { get => images; set { images = value; foreach (var i in Items) i.Sync(); } }
         public Control Form
         {
