@@ -1,0 +1,222 @@
+/* Stand-in for BemaFI32.dll, the Bematech fiscal printer (ECF) driver: a ready printer that
+   writes what it is sent to BemaFI32.txt in the working folder and keeps its memory in
+   BemaFI32.ecf there (serial, CNPJ, IE, counters COO/CCF/CRZ/CRO/GNF/CER, grand total in cents,
+   fiscal flags), so that reads after a sale show that sale. Answers go into the caller's
+   space-filled strings as the driver writes them: fixed-width digits, dates ddmmyy, money in
+   cents. Every call returns 1 (OK); RetornoImpressora answers ACK 6, ST1 0, ST2 0. */
+#include <stdio.h>
+#include <stdlib.h>
+#include <string.h>
+#include <time.h>
+
+static char serie[32] = "BE091010100011234567", cnpj[32] = "00000000000000", ie[32] = "ISENTO";
+static long long coo, ccf, crz, cro = 1, gnf, cer, gt, cancelado, subtotal, pago, desconto;
+static int flags, itens, dia_z;
+
+static void carrega(void)
+{
+    FILE *f = fopen("BemaFI32.ecf", "r");
+    if (!f) return;
+    if (fscanf(f, "%31s %31s %31s %lld %lld %lld %lld %lld %lld %lld %lld %lld %lld %d %d %d",
+               serie, cnpj, ie, &coo, &ccf, &crz, &cro, &gnf, &cer, &gt, &cancelado, &subtotal,
+               &pago, &flags, &itens, &dia_z) < 3) { }
+    fclose(f);
+}
+
+static void salva(void)
+{
+    FILE *f = fopen("BemaFI32.ecf", "w");
+    if (!f) return;
+    fprintf(f, "%s %s %s %lld %lld %lld %lld %lld %lld %lld %lld %lld %lld %d %d %d\n", serie, cnpj,
+            ie, coo, ccf, crz, cro, gnf, cer, gt, cancelado, subtotal, pago, flags, itens, dia_z);
+    fclose(f);
+}
+
+static int imprime(const char *comando, const char *a, const char *b, const char *c)
+{
+    FILE *f = fopen("BemaFI32.txt", "a");
+    if (f) {
+        fprintf(f, "%s|%s|%s|%s\n", comando, a ? a : "", b ? b : "", c ? c : "");
+        fclose(f);
+    }
+    salva();
+    return 1;
+}
+
+/* the answer, left-aligned within the caller's buffer (which holds as many spaces as it may take) */
+static int responde(char *buffer, const char *valor)
+{
+    size_t n = strlen(buffer), v = strlen(valor);
+    memcpy(buffer, valor, v < n ? v : n);
+    return 1;
+}
+
+static int numero(char *buffer, int digitos, long long valor)
+{
+    char texto[40];
+    snprintf(texto, sizeof texto, "%0*lld", digitos, valor);
+    return responde(buffer, texto);
+}
+
+/* "1.234,56", "1234.56" or "12" -> cents (or thousandths for quantities); parsed by hand, as
+   strtod follows the program's locale */
+static long long valor(const char *texto, int casas)
+{
+    long long inteiro = 0, fracao = 0;
+    int virgula = texto && strchr(texto, ',') != NULL, depois = 0, digitos = 0, negativo = 0;
+    for (const char *c = texto; c && *c; c++) {
+        if (*c == '-') negativo = 1;
+        else if (*c == (virgula ? ',' : '.')) depois = 1;
+        else if (*c >= '0' && *c <= '9') {
+            if (!depois) inteiro = inteiro * 10 + (*c - '0');
+            else if (digitos < casas) { fracao = fracao * 10 + (*c - '0'); digitos++; }
+        }
+    }
+    while (digitos++ < casas) fracao *= 10;
+    for (int k = 0; k < casas; k++) inteiro *= 10;
+    return negativo ? -(inteiro + fracao) : inteiro + fracao;
+}
+
+static int data(char *buffer, const char *formato)
+{
+    char texto[16];
+    time_t agora = time(NULL);
+    strftime(texto, sizeof texto, formato, localtime(&agora));
+    return responde(buffer, texto);
+}
+
+static int hoje(void)
+{
+    time_t agora = time(NULL);
+    struct tm *t = localtime(&agora);
+    return (t->tm_year + 1900) * 10000 + (t->tm_mon + 1) * 100 + t->tm_mday;
+}
+
+/* status */
+int Bematech_FI_VerificaImpressoraLigada(void) { return 1; }
+int Bematech_FI_RetornoImpressora(int *ack, int *st1, int *st2) { *ack = 6; *st1 = 0; *st2 = 0; return 1; }
+int Bematech_FI_FlagsFiscais(int *f)
+{
+    carrega();
+    *f = flags | (dia_z == hoje() ? 8 : 0);
+    return 1;
+}
+int Bematech_FI_VerificaZPendente(char *b) { return responde(b, "0"); }
+int Bematech_FI_VerificaEstadoGaveta(int *estado) { *estado = 0; return 1; }
+
+/* identity and counters */
+int Bematech_FI_NumeroSerieMFD(char *b) { carrega(); return responde(b, serie); }
+int Bematech_FI_CNPJMFD(char *b) { carrega(); return responde(b, cnpj); }
+int Bematech_FI_InscricaoEstadualMFD(char *b) { carrega(); return responde(b, ie); }
+int Bematech_FI_CGC_IE(char *c, char *i) { carrega(); responde(c, cnpj); return responde(i, ie); }
+int Bematech_FI_NumeroCaixa(char *b) { return numero(b, 4, 1); }
+int Bematech_FI_NumeroCupom(char *b) { carrega(); return numero(b, 6, coo); }
+int Bematech_FI_ContadorCupomFiscalMFD(char *b) { carrega(); return numero(b, 6, ccf); }
+int Bematech_FI_NumeroOperacoesNaoFiscais(char *b) { carrega(); return numero(b, 6, gnf); }
+int Bematech_FI_ContadorRelatoriosGerenciaisMFD(char *b) { carrega(); return numero(b, 6, cer); }
+int Bematech_FI_NumeroReducoes(char *b) { carrega(); return numero(b, 4, crz); }
+int Bematech_FI_NumeroSubstituicoesProprietario(char *b) { carrega(); return numero(b, 4, cro); }
+int Bematech_FI_GrandeTotal(char *b) { carrega(); return numero(b, 18, gt); }
+int Bematech_FI_SubTotal(char *b) { carrega(); return numero(b, 14, subtotal - desconto); }
+int Bematech_FI_Cancelamentos(char *b) { carrega(); return numero(b, 14, cancelado); }
+int Bematech_FI_UltimoItemVendido(char *b) { carrega(); return numero(b, 4, itens); }
+int Bematech_FI_DataMovimento(char *b) { return data(b, "%d%m%y"); }
+int Bematech_FI_DataHoraImpressora(char *d, char *h) { data(d, "%d%m%y"); return data(h, "%H%M%S"); }
+int Bematech_FI_VersaoFirmwareMFD(char *b) { return responde(b, "010101"); }
+int Bematech_FI_ModeloImpressora(char *b) { return responde(b, "MP-4200 TH FI"); }
+int Bematech_FI_MarcaModeloTipoImpressoraMFD(char *marca, char *modelo, char *tipo)
+{
+    responde(marca, "BEMATECH");
+    responde(modelo, "MP-4200 TH FI");
+    return responde(tipo, "ECF-IF");
+}
+
+/* sale */
+static int abre(const char *cpf)
+{
+    carrega();
+    coo++; ccf++;
+    flags |= 1 | 32;
+    subtotal = pago = desconto = 0;
+    itens = 0;
+    return imprime("AbreCupom", cpf, "", "");
+}
+int Bematech_FI_AbreCupom(const char *cpf) { return abre(cpf); }
+int Bematech_FI_AbreCupomMFD(const char *cpf, const char *nome, const char *endereco) { return abre(cpf); }
+int Bematech_FI_VendeItemDepartamento(const char *codigo, const char *descricao, const char *aliquota,
+                                      const char *preco, const char *quantidade, const char *acrescimo,
+                                      const char *descontoItem, const char *departamento, const char *unidade)
+{
+    carrega();
+    long long item = valor(preco, 2) * valor(quantidade, 3) / 1000 + valor(acrescimo, 2) - valor(descontoItem, 2);
+    subtotal += item;
+    itens++;
+    return imprime("VendeItem", codigo, descricao, quantidade);
+}
+int Bematech_FI_CancelaItemGenerico(const char *item) { return imprime("CancelaItem", item, "", ""); }
+int Bematech_FI_IniciaFechamentoCupom(const char *acrescimoDesconto, const char *tipo, const char *v)
+{
+    carrega();
+    long long quanto = tipo && tipo[0] == '%' ? subtotal * valor(v, 2) / 10000 : valor(v, 2);
+    desconto = acrescimoDesconto && (acrescimoDesconto[0] == 'A' || acrescimoDesconto[0] == 'a') ? -quanto : quanto;
+    flags |= 2;
+    return imprime("IniciaFechamento", acrescimoDesconto, tipo, v);
+}
+int Bematech_FI_EfetuaFormaPagamento(const char *forma, const char *v)
+{
+    carrega();
+    pago += valor(v, 2);
+    return imprime("Pagamento", forma, v, "");
+}
+int Bematech_FI_TerminaFechamentoCupom(const char *mensagem)
+{
+    carrega();
+    gt += subtotal - desconto;
+    flags &= ~3;
+    return imprime("FechaCupom", mensagem, "", "");
+}
+int Bematech_FI_CancelaCupom(void)
+{
+    carrega();
+    if (!(flags & 1)) coo++;
+    cancelado += subtotal - desconto;
+    flags &= ~3;
+    return imprime("CancelaCupom", "", "", "");
+}
+
+/* linked (card) receipts, non-fiscal operations, management reports */
+int Bematech_FI_AbreComprovanteNaoFiscalVinculado(const char *forma, const char *v, const char *cupom)
+{
+    carrega(); coo++; gnf++;
+    return imprime("AbreVinculado", forma, v, cupom);
+}
+int Bematech_FI_UsaComprovanteNaoFiscalVinculado(const char *texto) { return imprime("Vinculado", texto, "", ""); }
+int Bematech_FI_FechaComprovanteNaoFiscalVinculado(void) { return imprime("FechaVinculado", "", "", ""); }
+int Bematech_FI_Sangria(const char *v) { carrega(); coo++; gnf++; return imprime("Sangria", v, "", ""); }
+int Bematech_FI_Suprimento(const char *v, const char *forma) { carrega(); coo++; gnf++; return imprime("Suprimento", v, forma, ""); }
+int Bematech_FI_AbreRelatorioGerencialMFD(const char *indice)
+{
+    carrega(); coo++; cer++;
+    return imprime("AbreGerencial", indice, "", "");
+}
+int Bematech_FI_RelatorioGerencial(const char *texto)
+{
+    return imprime("Gerencial", texto, "", "");
+}
+int Bematech_FI_FechaRelatorioGerencial(void) { return imprime("FechaGerencial", "", "", ""); }
+
+/* readings */
+int Bematech_FI_LeituraX(void) { carrega(); coo++; cer++; return imprime("LeituraX", "", "", ""); }
+int Bematech_FI_ReducaoZ(const char *d, const char *h)
+{
+    carrega(); coo++; crz++;
+    dia_z = hoje();
+    flags &= ~3;
+    return imprime("ReducaoZ", d, h, "");
+}
+
+/* set-up and drawer */
+int Bematech_FI_FechaPortaSerial(void) { return 1; }
+int Bematech_FI_ProgramaTruncamento(void) { return 1; }
+int Bematech_FI_AcionaGaveta(void) { return imprime("AcionaGaveta", "", "", ""); }
+int Bematech_FI_AcionaGuilhotinaMFD(const char *modo) { return imprime("AcionaGuilhotina", modo, "", ""); }
