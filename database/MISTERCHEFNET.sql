@@ -1430,6 +1430,18 @@ CREATE TABLE [Configurações Fechamento Caixa] (
 [Subdiretorio FTP] varchar(100) NULL
 )
 GO
+CREATE TABLE [CONFIG_EMAIL] (
+[SERVIDOR] varchar(100) NULL,
+[REMETENTE] varchar(100) NULL,
+[USUARIO] varchar(100) NULL,
+[SENHA] varchar(100) NULL,
+[PORTA] int NULL,
+[SSL] bit NULL DEFAULT 0,
+[OPERADOR] varchar(100) NULL,
+[EnviarCopiaEmailParaCentral] bit NULL DEFAULT 0,
+[EmailDestinatarioTestes] varchar(255) NULL
+)
+GO
 CREATE TABLE [Configurações Fidelidade] (
 [Servidor] varchar(100) NULL,
 [Banco] varchar(100) NULL,
@@ -7815,6 +7827,24 @@ CREATE PROCEDURE [Configuracoes_Financeiro_Seleciona]
 AS
 SELECT * FROM [Configurações Financeiro]
 GO
+CREATE PROCEDURE [CONFIG_EMAIL_Filtrar]
+AS
+SELECT TOP 1 * FROM [CONFIG_EMAIL]
+GO
+CREATE PROCEDURE [CONFIG_EMAIL_GRAVAR]
+@SERVIDOR varchar(100) = NULL,
+@REMETENTE varchar(100) = NULL,
+@USUARIO varchar(100) = NULL,
+@SENHA varchar(100) = NULL,
+@PORTA int = NULL,
+@SSL bit = NULL,
+@OPERADOR varchar(100) = NULL,
+@EnviarCopiaEmailParaCentral bit = NULL,
+@EmailDestinatarioTestes varchar(255) = NULL
+AS
+DELETE FROM [CONFIG_EMAIL]
+INSERT INTO [CONFIG_EMAIL] ([SERVIDOR], [REMETENTE], [USUARIO], [SENHA], [PORTA], [SSL], [OPERADOR], [EnviarCopiaEmailParaCentral], [EmailDestinatarioTestes]) VALUES (@SERVIDOR, @REMETENTE, @USUARIO, @SENHA, @PORTA, @SSL, @OPERADOR, @EnviarCopiaEmailParaCentral, @EmailDestinatarioTestes)
+GO
 CREATE PROCEDURE [Configuracoes_Fiscais_Seleciona]
 AS
 SELECT * FROM [Configurações Fiscais]
@@ -13591,6 +13621,8 @@ GO
 INSERT INTO [Configurações Usuarios] ([Caixa]) VALUES (0)
 GO
 INSERT INTO [Configurações Vendas] ([Regime Especial]) VALUES (0)
+GO
+INSERT INTO [ConfiguracoesSat] ([ExibeLogomarca]) VALUES (0)
 GO
 INSERT INTO [G-ECF Configurações] ([Porta ECF]) VALUES (0)
 GO

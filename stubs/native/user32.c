@@ -16,3 +16,10 @@ int ExitWindowsEx(int flags, int reserved)
     fclose(f);
     return 1;
 }
+
+/* BlockInput: the X display has no input to hold back from other programs; the request is
+   taken as done. */
+int BlockInput(int block)
+{
+    return 1;
+}
