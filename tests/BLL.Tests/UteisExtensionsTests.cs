@@ -1,0 +1,54 @@
+using System;
+using System.Collections.Generic;
+using System.IO;
+using UteisExtensions;
+using Xunit;
+
+namespace BLL.Tests
+{
+    public class UteisExtensionsTests
+    {
+        [Fact]
+        public void J074_1_ConversoesTolerantesANuloEDBNull()
+        {
+            Ambiente.Prepara();
+            Assert.Equal(0m, DBNull.Value.ToDecimal());
+            Assert.Equal(0, ((object)null).ToInt32());
+            Assert.Equal(1234.5m, ((object)"1.234,5").ToDecimal());
+            Assert.Equal("", DBNull.Value.ToStringDBNull());
+            Assert.Throws<Exception>(() => ((object)"abc").ToDecimal());
+            var copia = new List<string> { "a" }.DeepClone();
+            Assert.Equal("a", copia[0]);
+        }
+
+        [Fact]
+        public void J074_2_CamposDoSpedPeloTipo()
+        {
+            Ambiente.Prepara();
+            Assert.Equal("00042", "42".SetPadraoSped(TipoDadoEFD.Numerico, 5, 0, true));
+            Assert.Equal("3,14", "3.14159".SetPadraoSped(TipoDadoEFD.Numerico, 10, 2, true));
+            Assert.Equal("15032024", "15/03/2024".SetPadraoSped(TipoDadoEFD.Data, 8, 0, true));
+            Assert.Equal("", "".SetPadraoSped(TipoDadoEFD.Data, 8, 0, false));
+            Assert.Equal(12.34m, 12.349m.Truncar(2));
+            Assert.Equal("ab c", "ab\nc d".LimitarTamanho(4));
+        }
+
+        [Fact]
+        public void J074_3_LinhasDoComprovanteTef()
+        {
+            string texto = "029-000 = \"VIA CLIENTE\"" + Environment.NewLine + "030-000 = \"x\"" + Environment.NewLine + "029-001 = \"TOTAL\"";
+            Assert.Equal(new List<string> { "VIA CLIENTE", "TOTAL" }, Uteis.GetTextoTef("029", texto));
+        }
+
+        [Fact]
+        public void J074_4_LogSqlNoLogDaBibliotecaPrincipal()
+        {
+            Ambiente.Prepara();
+            File.WriteAllText("C:/Ms/SelleRioNet/sellerionet.ini", "[Geral]\r\nGravaLogSql=1\r\n");
+            ClassesMisterChefNet.ClasseFuncoesGerais.ConfigDiretorioSistemaWindows = "C:\\Windows\\System32\\";
+            Uteis.GravarLogSQL("SELECT 1 FROM [Teste 074]", true, true);
+            string log = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Logs", "ClassesMisterChefNet.SQL.log"));
+            Assert.Matches(@";SELECT 1 FROM \[Teste 074\];", log);
+        }
+    }
+}
