@@ -4,7 +4,7 @@ Imports ClassesMisterChefNet
 ''' Module-level fields are shared by every SimpleButtonMenuPAF instance, so the last button to set
 ''' a property wins for all of them.
 ''' </summary>
-Module mAuxiliar
+Public Module mAuxiliar
     Public cComCLS As ClasseFuncoesGerais 'Trecho adicionado
 
     Public cUsarECF As TorneVan.ClassesFiscais 'Trecho adicionado
