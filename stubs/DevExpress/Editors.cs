@@ -141,8 +141,10 @@ namespace DevExpress.XtraEditors.Controls
 
 namespace DevExpress.XtraEditors.Repository
 {
-    public class RepositoryItem : Component
+    public class RepositoryItem : Component, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         internal event Action Changed;
         internal void Change() => Changed?.Invoke();
         public RepositoryItem()
@@ -226,6 +228,7 @@ namespace DevExpress.XtraEditors.Repository
         public bool ShowPopupCloseButton { get; set; } = true;
         public bool AllowDropDownWhenReadOnly { get; set; }
         public ShowDropDown ShowDropDown { get; set; } = ShowDropDown.SingleClick;
+        public bool ShowPopupShadow { get; set; } = true;
         public event ClosedEventHandler Closed;
         internal void OnClosed(object s) => Closed?.Invoke(s, new ClosedEventArgs(PopupCloseMode.Normal));
     }
@@ -281,7 +284,6 @@ namespace DevExpress.XtraEditors.Repository
         public int SortColumnIndex { get; set; }
         public int DropDownRows { get; set; } = 7;
         public int PopupWidth { get; set; }
-        public bool ShowPopupShadow { get; set; } = true;
         public bool ShowLines { get; set; } = true;
         internal override Type EditorType => typeof(LookUpEdit);
     }
@@ -312,7 +314,14 @@ namespace DevExpress.XtraEditors.Repository
         public PictureSizeMode SizeMode { get; set; }
     }
 
-    public class RepositoryItemColorEdit : RepositoryItemPopupBase { }
+    public class RepositoryItemColorEdit : RepositoryItemPopupBase
+    {
+        public bool ShowWebColors { get; set; } = true;
+        public bool ShowSystemColors { get; set; } = true;
+        public bool ShowColorDialog { get; set; } = true;
+    }
+    public class RepositoryItemColorPickEdit : RepositoryItemColorEdit { }
+    public class RepositoryItemMemoExEdit : RepositoryItemPopupBase { public bool ShowIcon { get; set; } = true; }
 
     public class RepositoryItemCheckEdit : RepositoryItem
     {
@@ -740,8 +749,9 @@ namespace DevExpress.XtraEditors
     {
         public ColorEdit() : base(new Button { FlatStyle = FlatStyle.Flat }, new RepositoryItemColorEdit())
         {
-            Inner.Click += (s, e) => { using (var d = new ColorDialog { Color = Color }) if (d.ShowDialog(this) == DialogResult.OK) EditValue = d.Color; };
+            Inner.Click += (s, e) => ShowPopup();
         }
+        public void ShowPopup() { using (var d = new ColorDialog { Color = Color }) if (d.ShowDialog(this) == DialogResult.OK) EditValue = d.Color; }
         public new RepositoryItemColorEdit Properties => (RepositoryItemColorEdit)base.Properties;
         public Color Color { get => EditValue is Color c ? c : Color.Empty; set => EditValue = value; }
         internal override void Show(object v) { Inner.BackColor = v is Color c && !c.IsEmpty ? c : SystemColors.Control; Inner.Text = ""; }

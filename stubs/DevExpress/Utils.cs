@@ -31,6 +31,10 @@ namespace DevExpress.Utils
         public AppearanceObject AppearanceTitle { get; } = new AppearanceObject();
         public void SetTitle(Control control, string title) => tip.ToolTipTitle = title;
         public void SetToolTip(Control control, string text) => tip.SetToolTip(control, text);
+        public void SetToolTipIconType(Control control, ToolTipIconType type) => tip.ToolTipIcon = type == ToolTipIconType.Error ? ToolTipIcon.Error : type == ToolTipIconType.Warning || type == ToolTipIconType.Exclamation ? ToolTipIcon.Warning : type == ToolTipIconType.None ? ToolTipIcon.None : ToolTipIcon.Info;
+        public bool ShowBeak { get; set; }
+        public bool Rounded { get; set; }
+        public int ReshowDelay { get => tip.ReshowDelay; set => tip.ReshowDelay = value; }
     }
 
     public class DxCollection<T> : Collection<T>

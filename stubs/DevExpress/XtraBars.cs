@@ -32,6 +32,8 @@ namespace DevExpress.XtraBars
         public StateAppearances AppearanceMenu { get; } = new StateAppearances();
         public AppearanceObject SideStrip { get; } = new AppearanceObject();
         public AppearanceObject MenuBar { get; } = new AppearanceObject();
+        public AppearanceObject MenuCaption { get; } = new AppearanceObject();
+        public AppearanceObject SideStripNonRecent { get; } = new AppearanceObject();
     }
 
     public class BarOptions
@@ -207,6 +209,7 @@ namespace DevExpress.XtraBars
         }
         public DxCollection<LinkPersistInfo> LinksPersistInfo { get; } = new DxCollection<LinkPersistInfo>();
         public MenuAppearance MenuAppearance { get; } = new MenuAppearance();
+        public string MenuCaption { get; set; } = "";
         public event EventHandler Popup;
 
         internal override ToolStripMenuItem NewMenu(bool inMenu)
@@ -239,8 +242,10 @@ namespace DevExpress.XtraBars
         public DxCollection<LinkPersistInfo> LinksPersistInfo { get; } = new DxCollection<LinkPersistInfo>();
     }
 
-    public class BarManager : Component
+    public class BarManager : Component, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         Control form; object images;
         public BarManager()
         {

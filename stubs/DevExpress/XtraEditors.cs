@@ -58,6 +58,8 @@ namespace DevExpress.XtraEditors
             Appearance.Changed += (s, e) => { Appearance.ApplyTo(this); TextAlign = Appearance.TextOptions.Alignment(HorzAlignment.Near, VertAlignment.Top); Invalidate(); };
         }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public string ToolTip { get; set; }
+        public ToolTipIconType ToolTipIconType { get; set; }
         public LabelAutoSizeMode AutoSizeMode
         {
             get => sizeMode;

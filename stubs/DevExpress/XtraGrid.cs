@@ -201,6 +201,7 @@ namespace DevExpress.XtraGrid.Columns
         public bool FixedWidth { get; set; }
         public bool ReadOnly { get; set; }
         public bool ShowCaption { get; set; } = true;
+        public bool AllowShowHide { get; set; } = true;
         public bool ShowInCustomizationForm { get; set; } = true;
         public bool TabStop { get; set; } = true;
     }
@@ -1031,6 +1032,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public ScrollVisibility HorzScrollVisibility { get; set; } = ScrollVisibility.Auto;
         public ScrollVisibility VertScrollVisibility { get; set; } = ScrollVisibility.Auto;
         public string GroupPanelText { get; set; } = "";
+        public string ViewCaption { get; set; } = "";
         public int GroupRowHeight { get; set; }
         public int RowHeight { get; set; }
         public int BestFitMaxRowCount { get; set; } = -1;
@@ -1123,6 +1125,17 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
     }
 
     public class AdvBandedGridView : BandedGridView { }
+}
+
+namespace DevExpress.XtraGrid.Blending
+{
+    // Alpha blending of the grid's parts: the grid here draws them opaque.
+    public class XtraGridBlending : Component
+    {
+        public XtraGridBlending() { }
+        public XtraGridBlending(IContainer container) { container.Add(this); }
+        public GridControl GridControl { get; set; }
+    }
 }
 
 namespace DevExpress.XtraGrid.Export

@@ -195,8 +195,10 @@ namespace DevExpress.XtraPrinting
         public PageFooterArea Footer { get; }
     }
 
-    public class PrintingSystem : System.ComponentModel.Component
+    public class PrintingSystem : System.ComponentModel.Component, System.ComponentModel.ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public PrintingSystem() { }
         public PrintingSystem(System.ComponentModel.IContainer container) { container.Add(this); }
         public bool ShowMarginsWarning { get; set; } = true;
