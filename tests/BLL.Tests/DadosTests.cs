@@ -58,6 +58,7 @@ namespace BLL.Tests
             var cfg = new ConfiguracaoEcfDAL(new ClasseFuncoesGerais()).GetEcfConfiguracoes(false);
             Assert.Equal("BEMATECH MP-4000", cfg.NomeModeloEcf);
             Assert.Equal("3", cfg.Porta);
+            Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [Modelo ECF] = NULL, [Porta ECF] = 0");
         }
 
         [Fact]

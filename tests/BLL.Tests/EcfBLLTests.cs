@@ -20,6 +20,7 @@ namespace BLL.Tests
             ACBrECF ecf = new ConfiguracaoEcfBLL(new ClasseFuncoesGerais()).ConfigurarEcf(false);
             Assert.Equal(ModeloECF.Epson, ecf.Modelo);
             Assert.Equal("4", ecf.Device.Porta);
+            Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [Modelo ECF] = NULL, [Porta ECF] = 0");
         }
 
         [Fact]
