@@ -99,9 +99,20 @@ namespace Xceed.Chart
 
         private Legend Legenda { get { return legends.Count > 0 ? legends[0] : null; } }
 
-        private Rectangle AreaGrafico(Rectangle r, List<KeyValuePair<string, Color>> itens)
+        // The legend stands at the right in one column, or below the chart with several columns.
+        private Rectangle AreaLegenda(Graphics g, Rectangle r, int itens)
         {
-            return itens.Count == 0 || Legenda == null ? r : new Rectangle(r.X, r.Y, r.Width * 3 / 4, r.Height);
+            if (itens == 0 || Legenda == null) return Rectangle.Empty;
+            int colunas = Math.Max(1, Math.Min(Legenda.Data.ColCount, itens));
+            if (colunas == 1) return new Rectangle(r.X + r.Width * 3 / 4 + 8, r.Y, r.Width / 4 - 8, r.Height);
+            int h = ((itens + colunas - 1) / colunas) * ((int)Legenda.Data.TextProps.Font.GetHeight(g) + 4);
+            return new Rectangle(r.X, r.Bottom - h, r.Width, h);
+        }
+
+        private Rectangle AreaGrafico(Graphics g, Rectangle r, List<KeyValuePair<string, Color>> itens)
+        {
+            Rectangle l = AreaLegenda(g, r, itens.Count);
+            return l.IsEmpty ? r : l.Y > r.Y ? new Rectangle(r.X, r.Y, r.Width, l.Y - r.Y - 4) : new Rectangle(r.X, r.Y, r.Width * 3 / 4, r.Height);
         }
 
         private static void AdicionaLegenda(SeriesBase s, Color cor, List<KeyValuePair<string, Color>> itens, Func<int, Color> corItem)
@@ -113,13 +124,14 @@ namespace Xceed.Chart
 
         private void DesenhaLegenda(Graphics g, List<KeyValuePair<string, Color>> itens, Rectangle r)
         {
-            if (itens.Count == 0 || Legenda == null) return;
+            Rectangle a = AreaLegenda(g, r, itens.Count);
+            if (a.IsEmpty) return;
             Font f = Legenda.Data.TextProps.Font;
             int colunas = Math.Max(1, Math.Min(Legenda.Data.ColCount, itens.Count));
-            int x0 = r.X + r.Width * 3 / 4 + 8, largura = (r.Right - x0) / colunas, altura = (int)f.GetHeight(g) + 4;
+            int largura = a.Width / colunas, altura = (int)f.GetHeight(g) + 4;
             for (int i = 0; i < itens.Count; i++)
             {
-                int x = x0 + (i % colunas) * largura, y = r.Y + (i / colunas) * altura;
+                int x = a.X + (i % colunas) * largura, y = a.Y + (i / colunas) * altura;
                 using (var b = new SolidBrush(itens[i].Value)) g.FillRectangle(b, x, y + 2, altura - 6, altura - 6);
                 g.DrawString(itens[i].Key, f, Brushes.Black, new RectangleF(x + altura, y, largura - altura, altura));
             }
@@ -128,7 +140,7 @@ namespace Xceed.Chart
         private void DesenhaPizza(Graphics g, PieSeries s, Rectangle r, List<KeyValuePair<string, Color>> itens)
         {
             AdicionaLegenda(s, Paleta[0], itens, i => Paleta[i % Paleta.Length]);
-            Rectangle a = AreaGrafico(r, itens);
+            Rectangle a = AreaGrafico(g, r, itens);
             int d = Math.Max(10, Math.Min(a.Width, a.Height) - 60);
             var circulo = new Rectangle(a.X + (a.Width - d) / 2, a.Y + (a.Height - d) / 2, d, d);
             double total = Enumerable.Range(0, s.Values.Count).Sum(i => Math.Abs(s.Values.GetValueForIndex(i)));
@@ -155,15 +167,15 @@ namespace Xceed.Chart
             var cores = series.Select((s, k) => s.BarFillEffect.Color.IsEmpty ? Paleta[k % Paleta.Length] : s.BarFillEffect.Color).ToList();
             for (int k = 0; k < series.Count; k++)
                 AdicionaLegenda(series[k], cores[k], itens, i => series.Count == 1 && series[k].BarFillEffect.Color.IsEmpty ? Paleta[i % Paleta.Length] : cores[k]);
-            Rectangle a = Rectangle.Inflate(AreaGrafico(r, itens), -10, -10);
+            Rectangle a = Rectangle.Inflate(AreaGrafico(g, r, itens), -10, -10);
             int linhas = series.Count(s => s.MultiBarMode == MultiBarMode.Series);
             bool profundidade = linhas > 1;
-            // The depth offset follows the view: none in a flat projection.
-            float dx = (float)(Math.Cos(c.View.Rotation * Math.PI / 180) * c.View.Elevation), dy = -(float)(Math.Sin(Math.Max(c.View.Elevation, 0) * Math.PI / 180) * 40);
-            float passoX = profundidade ? dx : 0, passoY = profundidade ? dy : 0;
-            int nLinhas = Math.Max(1, profundidade ? linhas : 1);
-            var plano = new RectangleF(a.X + 50, a.Y - passoY * (nLinhas - 1), a.Width - 50 - Math.Abs(passoX) * (nLinhas - 1), a.Height - 20 + passoY * (nLinhas - 1));
             int n = series.Count == 0 ? 0 : series.Max(s => s.Values.Count);
+            // Rows along the depth axis step back as the view turns and rises: none in a flat view.
+            float passo = profundidade ? (a.Width - 50f) / Math.Max(1, n) * 0.3f * (float)Math.Sin(Math.Min(c.View.Elevation, 45) * Math.PI / 90) : 0;
+            float passoX = passo * (c.View.Rotation > 0 ? -1 : 1), passoY = -passo;
+            int nLinhas = Math.Max(1, profundidade ? linhas : 1);
+            var plano = new RectangleF(a.X + 50 + Math.Max(0, -passoX) * (nLinhas - 1), a.Y - passoY * (nLinhas - 1), a.Width - 50 - Math.Abs(passoX) * (nLinhas - 1), a.Height - 20 + passoY * (nLinhas - 1));
             var valores = series.SelectMany(s => Enumerable.Range(0, s.Values.Count).Select(s.Values.GetValueForIndex))
                 .Concat(c.Axis(StandardAxis.PrimaryY).ConstLines.Select(l => l.Value)).Concat(series.Select(s => s.Origin)).DefaultIfEmpty(0).ToList();
             double min = Math.Min(0, valores.Min()), max = Math.Max(valores.Max(), min + 1);
@@ -184,7 +196,7 @@ namespace Xceed.Chart
             {
                 BarSeries s = series[k];
                 int linha = profundidade ? k : 0, coluna = profundidade ? 0 : k;
-                float ox = passoX * linha, oy = passoY * linha, largura = categoria * 0.7f / grupos;
+                float ox = passoX * linha, oy = passoY * linha, largura = categoria * (profundidade ? 0.5f : 0.7f) / grupos;
                 for (int i = 0; i < s.Values.Count; i++)
                 {
                     double v = s.Values.GetValueForIndex(i);
