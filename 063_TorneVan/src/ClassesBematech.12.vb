@@ -216,12 +216,12 @@ Partial Public Class ClassesBematech
             If ComBD Then
                 ComCLS.CampoOptional(ConnR, "SELECT [CRZ] FROM [Mapa Resumo] WHERE [Nº ECF] = " & C_numCampo(Val(NumeroECF), False) & _
                 " AND [Nº Serie ECF] = " & C_strCampo(SerieECF, False, 1, False) & _
-                " AND [CRZ] = " & crtNumero(CDbl2(crz) - 1), False, False, "CRZ", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                " AND [CRZ] = " & crtNumero(CDbl2(crz) - 1), False, False, "CRZ", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                 ' A CRZ already stored for this ECF number and serial ends the call here with True
                 ' and Retorno3 set, so reading the same Z again adds no second summary row.
                 If ComCLS.CampoOptional(ConnR, "SELECT [CRZ] FROM [Mapa Resumo] WHERE [Nº ECF] = " & C_numCampo(Val(NumeroECF), False) & _
                 " AND [Nº Serie ECF] = " & C_strCampo(SerieECF, False, 1, False) & _
-                " AND [CRZ] = " & crtNumero(crz), False, False, "CRZ", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "") Then
+                " AND [CRZ] = " & crtNumero(crz), False, False, "CRZ", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "") Then
                     BematechRetornaUltimaZ = True
                     ComCLS.Retorno3 = cro
                     Exit Function

@@ -338,7 +338,7 @@ Partial Public Class ClassesElgin
                 ' is returned.
                 conteudo = Microsoft.VisualBasic.Left(conteudo, conteudo.Length - 262)
 
-                If Not Grava_Arquivo_Texto(ArqCotepe, conteudo) Then
+                If Not Util.FileIO.Grava_Arquivo_Texto(ArqCotepe, conteudo) Then
                     Exit Function
                 End If
 
@@ -571,7 +571,7 @@ Partial Public Class ClassesElgin
                 Else
                     ' For the serial variant the text is read from C:\Retorno.txt rather than the
                     ' printer return.
-                    ElginRetornoTexto = Util.LeArquivoTexto("C:\Retorno.txt", False)
+                    ElginRetornoTexto = Util.FileIO.LeArquivoTexto("C:\Retorno.txt", False)
                     Return True
                 End If
             End If

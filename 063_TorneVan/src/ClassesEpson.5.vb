@@ -11,6 +11,7 @@ Partial Module ClassesEpson
 #Region " Métodos Funções EPSON Óki Dll"
     
 #Region "TEF"
+    Dim Numerolinhas As String
     ''' <summary>
     ''' Rebuilds the receipt text line by line, repeating it for the configured number of copies and
     ''' counting the output lines in Numerolinhas.
@@ -648,7 +649,7 @@ reLeZ:
                                             ' returns.
                                             arquivoPaf = GeraTempPaf(proc_ler,
                                                                      impReducaoZ,
-                                                                     Sistema.Numero_Caixa,
+                                                                     Configuracoes.Config.CaixaNumero,
                                                                      Configuracoes.Config.ECF_Ultima_Reducao_Z,
                                                                      Configuracoes.Config.ECF_Ultimo_ENI)
                                         End Sub, True)
@@ -663,7 +664,7 @@ reLeZ:
             If Configuracoes.Config.ConfigEstado.ToUpper = "SE" Then ' nesse estado todos usam a MFD, independente do modelo do ecf
                 ' In SE a failed MFD download makes the function return False even though the Z
                 ' reading has already been issued.
-                If Not LeituraArquivoMFDECF(ModeloECF, dataUltimaZ, dataUltimoENI, ClassesFiscais.enumTipoDownload.Data, 11, False) Then
+                If Not ComCLF.LeituraArquivoMFDECF(ModeloECF, dataUltimaZ, dataUltimoENI, ClassesFiscais.enumTipoDownload.Data, 11, False) Then
                     EpsonReducaoZECF = False
                     Exit Function
                 End If

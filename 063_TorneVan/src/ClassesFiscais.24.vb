@@ -1800,7 +1800,7 @@ Partial Public Class ClassesFiscais
             End If
             ' Signing runs only after the file exists on disk, since it reads the file at
             ' Path.
-            strEAD = PAFGeraEAD(Path)
+            strEAD = EmPAF.PAFGeraEAD(Path)
 
             ' With the "G-ECF" model configured, no message is shown and the method returns
             ' True silently.

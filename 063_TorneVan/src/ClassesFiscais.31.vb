@@ -190,6 +190,11 @@ Partial Public Class ClassesFiscais
         Total = 3
     End Enum
 
+    ' Layout of the fiscal file downloads (TipoLayout): 2 = TDM, the one the SE Z downloads take.
+    Public Enum enumTipoGeracao As Integer
+        EADSERIE = 2
+    End Enum
+
 #End Region
 
 End Class

@@ -81,9 +81,9 @@ Partial Module ClassesSweda
                     Dim Gerador As New Util.AsyncManager
                     Gerador.MessageProgressBar = "Gerando arquivo. Aguarde ..."
                     ' Arquivo is tested right after InvokeAsync, so this relies on the call having
-                    ' run GeraPafEcf to the end. An empty or whitespace name is reported as not
+                    ' run GeraArquivoPafEcf to the end. An empty or whitespace name is reported as not
                     ' enough data.
-                    Gerador.InvokeAsync(Sub() Arquivo = GeraPafEcf(Retorno2, ClassesSelleRioNet.configuracoes.ConfigS.ConfigArquivos.Logo, , , SerieECF), True)
+                    Gerador.InvokeAsync(Sub() Arquivo = GeraArquivoPafEcf(Retorno2, Retorno1, StringConnR, SerieECF, ModeloECF, UF, True), True)
                     If Not String.IsNullOrWhiteSpace(Arquivo) Then
                         MsgBox("Arquivo PafEcf gerado com sucesso " + Arquivo + "!", MsgBoxStyle.Information, Configuracoes.Config.paf_nome)
                     Else

@@ -446,17 +446,17 @@ Partial Module DARUMA32
 
                 ' The label fills the first 32 characters, and the value starts at column 34.
                 If InStr(UCase(Mid(linha, 1, 32)), "CONTADOR DE REINÍCIO DE OPERAÇÃO") > 0 Then
-                    CRO_ESP = Mid(linha, 34, linha.Length - 33).Trim
+                    ClassesFiscais.CRO_ESP = Mid(linha, 34, linha.Length - 33).Trim
                     CREnc = True
                 End If
 
                 If InStr(UCase(Mid(linha, 1, 22)), "CONTADOR DE REDUÇÕES Z") > 0 Then
-                    CRZ_ESP = Mid(linha, 24, linha.Length - 23).Trim
+                    ClassesFiscais.CRZ_ESP = Mid(linha, 24, linha.Length - 23).Trim
                     CRZEnc = True
                 End If
 
                 If InStr(UCase(Mid(linha, 1, 17)), "TOTALIZADOR GERAL") > 0 Then
-                    GT_ESP = Mid(linha, 19, linha.Length - 18).Trim
+                    ClassesFiscais.GT_ESP = Mid(linha, 19, linha.Length - 18).Trim
                     GrTEnc = True
                 End If
                 ' Reading stops once all three labels are found. A label never found leaves its

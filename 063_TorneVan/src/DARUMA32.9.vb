@@ -127,7 +127,7 @@ aqui:
                     Dim NomeArquivo As String = "C:\Ms\Misterchefnet\Gerencial.txt"
 
                     ' The file is deleted first so no text from an earlier slip remains in it.
-                    If File.Exists(NomeArquivo) Then 'apaga o arquivo
+                    If IO.File.Exists(NomeArquivo) Then 'apaga o arquivo
                         Kill(NomeArquivo)
                     End If
 

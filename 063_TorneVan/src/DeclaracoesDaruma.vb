@@ -63,6 +63,7 @@ Public Module DeclaracoesDaruma
     Public Declare Function rStatusImpressora_ECF_Daruma Lib "DarumaFrameWork.dll" (ByRef p1 As Integer) As Integer
     Public Declare Function rVerificarImpressoraLigada_ECF_Daruma Lib "DarumaFrameWork.dll" () As Integer
     Public Declare Function rVerificarReducaoZ_ECF_Daruma Lib "DarumaFrameWork.dll" (ByVal p1 As String) As Integer
+    Public Declare Function eDefinirProduto Lib "DarumaFrameWork.dll" Alias "eDefinirProduto_Daruma" (ByVal p1 As String) As Integer
     Public Declare Function regAlteraValorChave Lib "DarumaFrameWork.dll" (ByVal p1 As String, ByVal p2 As String, ByVal p3 As String) As Integer
     Public Declare Function regAlterarValor_Daruma Lib "DarumaFrameWork.dll" (ByVal p1 As String, ByVal p2 As String) As Integer
     Public Declare Function regRetornaValorChave_DarumaFramework Lib "DarumaFrameWork.dll" (ByVal p1 As String, ByVal p2 As String, ByVal p3 As String) As Integer

@@ -3,7 +3,7 @@
 ''' Visual Basic passes them to a DLL: the driver writes its answers into the space-filled strings
 ''' in place; money goes as digits with the number of decimals apart. 0 = OK.
 ''' </summary>
-Public Module DeclaracoesEpson
+Partial Module ClassesEpson
     Public Declare Function EPSON_Config_Forma_Pagamento Lib "InterfaceEpson.dll" (ByVal p1 As String, ByVal p2 As String, ByVal p3 As String) As Integer
     Public Declare Function EPSON_Config_Habilita_CAT52_Auto Lib "InterfaceEpson.dll" (ByVal p1 As String) As Integer
     Public Declare Function EPSON_Config_Habilita_EAD Lib "InterfaceEpson.dll" (ByVal p1 As String) As Integer

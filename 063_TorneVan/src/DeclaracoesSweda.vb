@@ -6,6 +6,7 @@
 Public Module DeclaracoesSweda
     Public Declare Function ECF_AbreComprovanteNaoFiscalVinculado Lib "CONVECF.DLL" (ByVal p1 As String, ByVal p2 As String, ByVal p3 As String) As Integer
     Public Declare Function ECF_AbreCupomMFD Lib "CONVECF.DLL" (ByVal p1 As String, ByVal p2 As String, ByVal p3 As String) As Integer
+    Public Declare Function ECF_UltimoItemVendido Lib "CONVECF.DLL" (ByVal p1 As String) As Integer
     Public Declare Function ECF_AbrePortaSerial Lib "CONVECF.DLL" () As Integer
     Public Declare Function ECF_AbreRecebimentoNaoFiscalMFD Lib "CONVECF.DLL" (ByVal p1 As String, ByVal p2 As String, ByVal p3 As String) As Integer
     Public Declare Function ECF_AbreRelatorioGerencialMFD Lib "CONVECF.DLL" (ByVal p1 As String) As Integer
