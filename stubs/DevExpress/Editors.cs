@@ -560,15 +560,12 @@ namespace DevExpress.XtraEditors
         CheckEdit(CheckBox b) : base(b, new RepositoryItemCheckEdit())
         {
             box = b;
-            b.CheckStateChanged += (s, e) =>
-            {
-                Typed(b.CheckState == CheckState.Indeterminate ? Properties.ValueGrayed : b.Checked ? Properties.ValueChecked : Properties.ValueUnchecked);
-                CheckedChanged?.Invoke(this, e); CheckStateChanged?.Invoke(this, e);
-                ((RepositoryItemCheckEdit)Item)?.OnCheckedChanged(this, e);
-            };
+            b.CheckStateChanged += (s, e) => { Typed(State()); CheckStateChanged?.Invoke(this, e); };
+            b.CheckedChanged += (s, e) => { Typed(State()); CheckedChanged?.Invoke(this, e); ((RepositoryItemCheckEdit)Item)?.OnCheckedChanged(this, e); };
         }
         RepositoryItem Item => EditingControlDataGridView == null ? null : (EditingControlDataGridView.CurrentCell?.OwningColumn?.Tag as XtraGrid.Columns.GridColumn)?.ColumnEdit;
         public new RepositoryItemCheckEdit Properties => (RepositoryItemCheckEdit)base.Properties;
+        object State() => box.CheckState == CheckState.Indeterminate ? Properties.ValueGrayed : box.Checked ? Properties.ValueChecked : Properties.ValueUnchecked;
         public event EventHandler CheckedChanged, CheckStateChanged;
         public bool Checked { get => box.Checked; set => box.Checked = value; }
         public CheckState CheckState { get => box.CheckState; set => box.CheckState = value; }

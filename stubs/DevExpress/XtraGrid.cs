@@ -254,7 +254,7 @@ namespace DevExpress.XtraGrid.Columns
 
     public class GridColumn
     {
-        int visibleIndex = -1, groupIndex = -1; string caption, field = "";
+        int visibleIndex = -1, groupIndex = -1; string caption, fieldName = "";
         ColumnSortOrder sort; RepositoryItem edit; ColumnFilterInfo filter = ColumnFilterInfo.Empty;
         public ColumnView View { get; internal set; }
         public GridColumn()
@@ -280,8 +280,8 @@ namespace DevExpress.XtraGrid.Columns
         public ColumnGroupInterval GroupInterval { get; set; }
         public StringAlignment ImageAlignment { get; set; }
         public int AbsoluteIndex => View?.Columns.IndexOf(this) ?? -1;
-        public string FieldName { get => field; set { field = value ?? ""; View?.Rebuild(); } }
-        public string Caption { get => caption ?? field; set { caption = value; View?.Rebuild(); } }
+        public string FieldName { get => fieldName; set { fieldName = value ?? ""; View?.Rebuild(); } }
+        public string Caption { get => caption ?? fieldName; set { caption = value; View?.Rebuild(); } }
         public string CustomizationCaption { get; set; } = "";
         public int VisibleIndex { get => visibleIndex; set { visibleIndex = value < 0 ? -1 : value; View?.Rebuild(); } }
         public bool Visible

@@ -213,6 +213,7 @@ namespace DevExpress.XtraPrinting
         PrintPreviewFormEx form;
         public PrintPreviewFormEx PreviewFormEx => form ?? (form = new PrintPreviewFormEx(this));
         internal PrintDocument Document(PrintableComponentLink link) => new PageWriter(this, link).Document;
+        internal void Preview(PrintableComponentLink link, IWin32Window owner) { using (var f = new PreviewForm(new PageWriter(this, link).Render())) f.ShowDialog(owner); }
         public void ExportToPdf(string path) => Export.Pdf(path, Graph.Bricks.OfType<TextBrick>().Select(b => b.Text).ToArray(), Enumerable.Empty<string[]>(), new string[0]);
     }
 
@@ -237,7 +238,19 @@ namespace DevExpress.XtraPrinting
         protected override void OnShown(EventArgs e)
         {
             base.OnShown(e);
-            Controls.Add(new PrintPreviewControl { Dock = DockStyle.Fill, Document = system.Document(null) });
+            PreviewForm.Show(this, new PageWriter(system, null).Render());
+        }
+    }
+
+    // The pages drawn as images one under the other (no printer is needed to see them).
+    class PreviewForm : Form
+    {
+        internal PreviewForm(List<Bitmap> pages) { Text = "Visualizar impressão"; Width = 900; Height = 700; Show(this, pages); }
+        internal static void Show(Form f, List<Bitmap> pages)
+        {
+            var panel = new FlowLayoutPanel { Dock = DockStyle.Fill, AutoScroll = true, FlowDirection = FlowDirection.TopDown, WrapContents = false, BackColor = SystemColors.AppWorkspace };
+            foreach (var p in pages) panel.Controls.Add(new PictureBox { Image = p, SizeMode = PictureBoxSizeMode.AutoSize, Margin = new Padding(10) });
+            f.Controls.Add(panel);
         }
     }
 
@@ -268,8 +281,8 @@ namespace DevExpress.XtraPrinting
         }
         public void CreateDocument(PrintingSystem ps) { PrintingSystem = ps; CreateDocument(); }
         PrintDocument Document() { if (MarginalHeader == null) CreateDocument(); return PrintingSystem.Document(this); }
-        public void ShowPreviewDialog() { using (var d = new PrintPreviewDialog { Document = Document(), Width = 900, Height = 700 }) d.ShowDialog(); }
-        public void ShowPreviewDialog(IWin32Window owner) { using (var d = new PrintPreviewDialog { Document = Document(), Width = 900, Height = 700 }) d.ShowDialog(owner); }
+        public void ShowPreviewDialog() => ShowPreviewDialog(null);
+        public void ShowPreviewDialog(IWin32Window owner) { if (MarginalHeader == null) CreateDocument(); PrintingSystem.Preview(this, owner); }
         public void ShowPreview() => ShowPreviewDialog();
         public void Print(string printerName)
         {
@@ -332,6 +345,24 @@ namespace DevExpress.XtraPrinting
                 using (var f = new StringFormat { Alignment = footer.LineAlignment == BrickAlignment.Far ? StringAlignment.Far : footer.LineAlignment == BrickAlignment.Center ? StringAlignment.Center : StringAlignment.Near })
                     g.DrawString(string.Join("   ", footer.Content.Select(c => string.Format(c, page, pages))), footer.Font, Brushes.Black, new RectangleF(m.Left, m.Bottom + 4, m.Width, rowH), f);
             Draw(g, link?.MarginalFooter, m.Left, m.Bottom + rowH + 4, pages);
+        }
+
+        internal List<Bitmap> Render()
+        {
+            var ps = system.PageSettings; int w = ps.Landscape ? 1169 : 827, h = ps.Landscape ? 827 : 1169;
+            var pages = new List<Bitmap>(); page = 0; line = 0; reportHeader = false; bool more;
+            do
+            {
+                var bmp = new Bitmap(w, h); bmp.SetResolution(100, 100);
+                using (var g = Graphics.FromImage(bmp))
+                {
+                    g.Clear(Color.White);
+                    var e = new PrintPageEventArgs(g, new Rectangle(ps.LeftMargin, ps.TopMargin, w - ps.LeftMargin - ps.RightMargin, h - ps.TopMargin - ps.BottomMargin), new Rectangle(0, 0, w, h), null);
+                    PrintPage(e); more = e.HasMorePages;
+                }
+                pages.Add(bmp);
+            } while (more && pages.Count < 1000);
+            return pages;
         }
 
         int Pages(Graphics g, Rectangle m, Font font)
