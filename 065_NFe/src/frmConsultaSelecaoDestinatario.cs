@@ -7,7 +7,7 @@ using DevExpress.XtraEditors;
 using DevExpress.XtraGrid.Columns;
 
 using EmissorEletronico.Common;
-using ClassesSelleRioNet.Configuracoes;
+using ClassesMisterChefNet.Configuracoes;
 using NFe.Enum;
 using NFe.Util;
 
@@ -62,7 +62,7 @@ namespace NFe
         {
             this.validarFiltrosPesquisa();
             var criterio = (CriterioListItem)this.cBoxPesquisa.SelectedItem;
-            int codigoLoja = SessionSelleRio.CodigoLojaLogada;
+            int codigoLoja = SessionMisterChef.CodigoLojaLogada;
 
             if (Config.Config_Controle_Usar_Busca_Cliente_Loja)
             {

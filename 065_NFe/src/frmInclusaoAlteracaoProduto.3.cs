@@ -4,9 +4,7 @@ using RenroNex.Extensions;
 using EmissorEletronico.Common.Tributos;
 using EmissorEletronico.Enum;
 using Enum=EmissorEletronico.Enum;
-using EmissorEletronico.Consts;
 using RenroNex;
-using NFe.Visao;
 using EmissorEletronico.Common;
 using NFe.Util;
 
@@ -94,7 +92,7 @@ namespace NFe
             if (csosn.PadraoAliquotaCreditoLoja &&
                 (Regime == RegimeEnum.ME || Regime == RegimeEnum.EPP))
             {
-                txtICMSSimplesAliquota.Text = SessionSelleRio.LojaLogada.AliquotaCreditoSimplesNacional.ToString(FORMATACAO_VALOR);
+                txtICMSSimplesAliquota.Text = SessionMisterChef.LojaLogada.AliquotaCreditoSimplesNacional.ToString(FORMATACAO_VALOR);
             }
 
         }
@@ -530,7 +528,7 @@ namespace NFe
 
         private void btnProdutos_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
-            SessionSelleRio.TelasRetaguarda.AbrirCadastroProdutos();
+            SessionMisterChef.TelasRetaguarda.AbrirCadastroProdutos();
         }
         #endregion
 

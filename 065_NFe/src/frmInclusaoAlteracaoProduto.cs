@@ -7,7 +7,6 @@ using NFe.Business;
 using NFe.Util;
 using EmissorEletronico.Common;
 using EmissorEletronico.Common.Tributos;
-using EmissorEletronico.Controller;
 using RenroNex.Extensions;
 using ClassesMisterChefNet;
 using DevExpress.XtraBars;

@@ -161,7 +161,7 @@ namespace NFe
             if (cboEmissao.SelectedItem != null && ((TipoEmissaoEnum)cboEmissao.SelectedValue) == TipoEmissaoEnum.Propria)
             {
                 limparFornecedor();
-                txtEmitente.Text = SessionSelleRio.EmitentePadrao.RazaoSocial;
+                txtEmitente.Text = SessionMisterChef.EmitentePadrao.RazaoSocial;
                 txtEmitente.Enabled = false;
             }
             else
@@ -268,7 +268,7 @@ namespace NFe
             // default value.
             if (cupom.Emissao ==  TipoEmissaoEnum.Propria)
             {
-                cupom.Emitente =  SessionSelleRio.EmitentePadrao;
+                cupom.Emitente =  SessionMisterChef.EmitentePadrao;
             }
             else if (txtEmitente.Tag != null && !string.IsNullOrWhiteSpace(txtEmitente.Tag.ToString()))
             {
@@ -289,7 +289,7 @@ namespace NFe
         /// </summary>
         private void selecionarFornecedor()
         {
-            FornecedorDTO fornecedor = SessionSelleRio.TelasRetaguarda.AbrirListaFornecedores();
+            FornecedorDTO fornecedor = SessionMisterChef.TelasRetaguarda.AbrirListaFornecedores();
 
             // Only a supplier with a positive code and a name is accepted. Cancelling the list
             // leaves the previous choice in place.

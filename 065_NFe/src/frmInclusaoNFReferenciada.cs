@@ -203,7 +203,7 @@ namespace NFe
             if (cboEmissao.SelectedItem != null && (TipoEmissaoEnum)cboEmissao.SelectedValue == TipoEmissaoEnum.Propria)
             {
                 limparFornecedor();
-                txtEmitente.Text = SessionSelleRio.EmitentePadrao.RazaoSocial;
+                txtEmitente.Text = SessionMisterChef.EmitentePadrao.RazaoSocial;
                 txtEmitente.Enabled = false;
             }
             else
@@ -345,7 +345,7 @@ namespace NFe
             // Own issue always takes the session's default issuer, ignoring the Tag.
             if (nf.Emissao == TipoEmissaoEnum.Propria && nf.Emissao != null)
             {
-                nf.Emitente = SessionSelleRio.EmitentePadrao;
+                nf.Emitente = SessionMisterChef.EmitentePadrao;
             }
             else if (txtEmitente.Tag != null && !string.IsNullOrWhiteSpace(txtEmitente.Tag.ToString()))
             {
@@ -385,7 +385,7 @@ namespace NFe
 
         private void selecionarFornecedor()
         {
-            FornecedorDTO fornecedor = SessionSelleRio.TelasRetaguarda.AbrirListaFornecedores();
+            FornecedorDTO fornecedor = SessionMisterChef.TelasRetaguarda.AbrirListaFornecedores();
             // A cancelled search or a supplier without a positive code and a name leaves the
             // current issuer unchanged.
             if (fornecedor != null && fornecedor.Codigo > 0 && !string.IsNullOrWhiteSpace(fornecedor.Nome))

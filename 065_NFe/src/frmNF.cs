@@ -18,7 +18,6 @@ namespace NFe
     using EmissorEletronico.Enum;
     using RenroNex.Extensions;
     using NFe.Business;
-    using NFe.Properties;
     using NFe.UserControls;
     using NFe.Util;
     using System;
@@ -34,8 +33,8 @@ namespace NFe
     public class frmNF : XtraForm
     {
         // Fields
-        private NotaFiscalEletronica m_service;
-        private ItemNotaFiscalEletronica m_serviceItemNFe;
+        private Business.NotaFiscalEletronica m_service;
+        private Business.ItemNotaFiscalEletronica m_serviceItemNFe;
         private Cadastro m_serviceCadastro;
         private NotaFiscalEletronicaDTO m_notaFiscal;
         private IContainer components;
@@ -150,8 +149,8 @@ namespace NFe
         }
         private void carregarDadosIniciais()
         {
-            this.m_service = new NotaFiscalEletronica();
-            this.m_serviceItemNFe = new ItemNotaFiscalEletronica(FinalidadeEnum.Normal);
+            this.m_service = new Business.NotaFiscalEletronica();
+            this.m_serviceItemNFe = new Business.ItemNotaFiscalEletronica(FinalidadeEnum.Normal);
             this.m_serviceCadastro = new Cadastro();
             this.carregarEmitente();
             this.carregarTipoNota();
@@ -160,7 +159,7 @@ namespace NFe
 
         private void carregarEmitente()
         {
-            this.ucEmitente1.Emitente = SessionSelleRio.EmitentePadrao;
+            this.ucEmitente1.Emitente = SessionMisterChef.EmitentePadrao;
         }
 
         private void validarNFe()
@@ -258,12 +257,12 @@ namespace NFe
             // Reading NotaFiscal first pulls in what the controls hold. The store's data, then the
             // note type configuration, are laid over it and pushed back into the controls.
             NotaFiscalEletronicaDTO notaFiscal = this.NotaFiscal;
-            DadosNotaFiscalEletronicaDTO dadosNotaFiscalEletronica = this.m_serviceCadastro.ObterDadosNfe(SessionSelleRio.CodigoLojaSelecionada);
+            DadosNotaFiscalEletronicaDTO dadosNotaFiscalEletronica = this.m_serviceCadastro.ObterDadosNfe(SessionMisterChef.CodigoLojaSelecionada);
             notaFiscal.DadosNotaFiscalEletronica = dadosNotaFiscalEletronica;
             // This reads the configuration stored in the session, so
-            // SessionSelleRio.CarregarConfiguracaoTipoNota must run before this method whenever the
+            // SessionMisterChef.CarregarConfiguracaoTipoNota must run before this method whenever the
             // note type changes.
-            notaFiscal = this.m_service.CarregarDadosConfiguracaoTipoNota(notaFiscal, SessionSelleRio.ConfiguracaoTipoNota);
+            notaFiscal = this.m_service.CarregarDadosConfiguracaoTipoNota(notaFiscal, SessionMisterChef.ConfiguracaoTipoNota);
             carregarNotaFiscalEletronica(notaFiscal);
             ucProdutosServicos1.Finalidade = notaFiscal.DadosNotaFiscalEletronica.Finalidade;
             // TipoDocumento is nullable; .Value throws if the store's data leaves it empty.
@@ -357,7 +356,7 @@ namespace NFe
         /// </summary>
         private bool efetuarRecebimento(NotaFiscalEletronicaDTO nfe)
         {
-            nfe.Pagamentos = SessionSelleRio.TelasRetaguarda.AbrirRecebimento(nfe);
+            nfe.Pagamentos = SessionMisterChef.TelasRetaguarda.AbrirRecebimento(nfe);
             return (nfe.Pagamentos != null);
         }
 
@@ -388,7 +387,7 @@ namespace NFe
         {
             if (MessageBox.Show(this, Resource.MSG_EncerrarAplicativo, Resource.MSG_PadraoTituloMsgboxNFe, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) == DialogResult.Yes)
             {
-                SessionSelleRio.FinalizarSessao();
+                SessionMisterChef.FinalizarSessao();
                 return true;
             }
             return false;
@@ -412,12 +411,12 @@ namespace NFe
 
         private void btnMenuCliente_ItemClick(object sender, ItemClickEventArgs e)
         {
-            SessionSelleRio.TelasRetaguarda.AbrirCadastroClientes();
+            SessionMisterChef.TelasRetaguarda.AbrirCadastroClientes();
         }
 
         private void btnMenuFornecedores_ItemClick(object sender, ItemClickEventArgs e)
         {
-            SessionSelleRio.TelasRetaguarda.AbrirCadastroFornecedores();
+            SessionMisterChef.TelasRetaguarda.AbrirCadastroFornecedores();
         }
 
         /// <summary>
@@ -429,9 +428,9 @@ namespace NFe
         {
             if (MessageBox.Show(this, Resource.MSG_PerderDados, Resource.MSG_PadraoTituloMsgboxNFe, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) == DialogResult.Yes)
             {
-                SessionSelleRio.TelasRetaguarda.AbrirCadastroLojas();
-                SessionSelleRio.CarregarEmitentePadrao();
-                SessionSelleRio.CarregarConfiguracaoEmissaoNFe();
+                SessionMisterChef.TelasRetaguarda.AbrirCadastroLojas();
+                SessionMisterChef.CarregarEmitentePadrao();
+                SessionMisterChef.CarregarConfiguracaoEmissaoNFe();
                 this.carregarEmitente();
                 this.carregarDadosNfe();
                 this.configuraAbas();
@@ -440,7 +439,7 @@ namespace NFe
 
         private void btnMenuProdutos_ItemClick(object sender, ItemClickEventArgs e)
         {
-            SessionSelleRio.TelasRetaguarda.AbrirCadastroProdutos();
+            SessionMisterChef.TelasRetaguarda.AbrirCadastroProdutos();
         }
 
         /// <summary>
@@ -454,7 +453,7 @@ namespace NFe
             {
                 // ToInt comes from the RenroNex extensions and parses the bound Codigo
                 // value.
-                SessionSelleRio.CarregarConfiguracaoTipoNota(cboTipoNota.SelectedValue.ToString().ToInt());
+                SessionMisterChef.CarregarConfiguracaoTipoNota(cboTipoNota.SelectedValue.ToString().ToInt());
                 this.carregarDadosNfe();
             }
         }
@@ -476,10 +475,10 @@ namespace NFe
         private void btnMenuFechamentoCaixa_ItemClick(object sender, ItemClickEventArgs e)
         {
             // A successful cash closing also ends the session.
-            if (SessionSelleRio.TelasRetaguarda.FechamentoCaixa())
+            if (SessionMisterChef.TelasRetaguarda.FechamentoCaixa())
             {
                 MessageBox.Show(Resource.MSG_FechamentoCaixaSucesso, Resource.MSG_PadraoTituloMsgboxNFe, MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1);
-                SessionSelleRio.FinalizarSessao();
+                SessionMisterChef.FinalizarSessao();
             }
         }
 
@@ -489,7 +488,7 @@ namespace NFe
         /// </summary>
         private void btnMenuTipoNota_ItemClick(object sender, ItemClickEventArgs e)
         {
-            SessionSelleRio.TelasRetaguarda.AbrirCadastroTipoNota();
+            SessionMisterChef.TelasRetaguarda.AbrirCadastroTipoNota();
             this.carregarTipoNota();
         }
 
@@ -515,12 +514,12 @@ namespace NFe
 
         private void btnMenuRetiradaCaixa_ItemClick(object sender, ItemClickEventArgs e)
         {
-            SessionSelleRio.TelasRetaguarda.AbrirRetiradaCaixa();
+            SessionMisterChef.TelasRetaguarda.AbrirRetiradaCaixa();
         }
 
         private void btnMenuTipoNotaConfiguracoes_ItemClick(object sender, ItemClickEventArgs e)
         {
-            SessionSelleRio.TelasRetaguarda.AbrirCadastroTipoNotaConfiguracoes();
+            SessionMisterChef.TelasRetaguarda.AbrirCadastroTipoNotaConfiguracoes();
             this.carregarTipoNota();
         }
 

@@ -6,7 +6,6 @@ using EmissorEletronico.Common;
 using EmissorEletronico.Common.Tributos;
 using EmissorEletronico.Enum;
 using RenroNex.Extensions;
-using NFe.Common;
 using NFe.Util;
 
 namespace NFe.Business
@@ -90,26 +89,26 @@ namespace NFe.Business
         {
             // With no invoice type configuration, or with no item or product, the item is returned
             // unchanged.
-            if (SessionSelleRio.ConfiguracaoTipoNota == null || item == null || item.Produto == null)
+            if (SessionMisterChef.ConfiguracaoTipoNota == null || item == null || item.Produto == null)
                 return item;
 
             // PrecoAUsar 1 replaces the unit price with the purchase price on the product object;
             // any other value keeps the sale price.
-            if (SessionSelleRio.ConfiguracaoTipoNota.PrecoAUsar == 1)
+            if (SessionMisterChef.ConfiguracaoTipoNota.PrecoAUsar == 1)
                 item.Produto.PrecoUnitario = item.Produto.PrecoCompra;
 
             // ICMS and PIS/COFINS are decided separately. The ICMS step runs first because the
             // taxed branch also overwrites PIS and COFINS, and the second step may replace them
             // again.
-            if (SessionSelleRio.ConfiguracaoTipoNota.Tributado.HasValue && SessionSelleRio.ConfiguracaoTipoNota.Tributado.Value)
+            if (SessionMisterChef.ConfiguracaoTipoNota.Tributado.HasValue && SessionMisterChef.ConfiguracaoTipoNota.Tributado.Value)
                 item = this.preencherDadosPadraoConfiguracaoTipoNotaTributado(item);
             else
                 item = this.preencherDadosPadraoConfiguracaoTipoNotaNaoTributado(item);
 
             // When the type is taxed for PIS/COFINS, the product's own CSTs are used; otherwise
             // the invoice type's CSTs are used.
-            if (SessionSelleRio.ConfiguracaoTipoNota.TributadoPISCOFINS.HasValue &&
-                SessionSelleRio.ConfiguracaoTipoNota.TributadoPISCOFINS.Value)
+            if (SessionMisterChef.ConfiguracaoTipoNota.TributadoPISCOFINS.HasValue &&
+                SessionMisterChef.ConfiguracaoTipoNota.TributadoPISCOFINS.Value)
                 item = this.preencherDadosPadraoCadastroProdutoCSTPISCOFINS(item);
             else
                 item = this.preencherDadosPadraoConfiguracaoTipoNotaCSTPISCOFINS(item);
@@ -121,26 +120,26 @@ namespace NFe.Business
         {
             // An empty CST leaves any PIS already on the item untouched. A code that is not in the
             // list becomes an empty CST object, so later code can read CST without a null check.
-            if (!string.IsNullOrEmpty(SessionSelleRio.ConfiguracaoTipoNota.CST_PIS))
+            if (!string.IsNullOrEmpty(SessionMisterChef.ConfiguracaoTipoNota.CST_PIS))
             {
                 item.PIS = new PisDTO
                 {
-                    CST = _listaCstPisCofins.Where(x => x.Codigo == SessionSelleRio.ConfiguracaoTipoNota.CST_PIS).FirstOrDefault(),
-                    TipoCalculo = SessionSelleRio.ConfiguracaoTipoNota.TipoCalculoPIS,
-                    Aliquota = SessionSelleRio.ConfiguracaoTipoNota.AliquotaPIS,
+                    CST = _listaCstPisCofins.Where(x => x.Codigo == SessionMisterChef.ConfiguracaoTipoNota.CST_PIS).FirstOrDefault(),
+                    TipoCalculo = SessionMisterChef.ConfiguracaoTipoNota.TipoCalculoPIS,
+                    Aliquota = SessionMisterChef.ConfiguracaoTipoNota.AliquotaPIS,
                 };
 
                 if (item.PIS.CST == null)
                     item.PIS.CST = new PisCofinsCstDTO();
             }
 
-            if (!string.IsNullOrEmpty(SessionSelleRio.ConfiguracaoTipoNota.CST_COFINS))
+            if (!string.IsNullOrEmpty(SessionMisterChef.ConfiguracaoTipoNota.CST_COFINS))
             {
                 item.COFINS = new CofinsDTO
                 {
-                    CST = _listaCstPisCofins.Where(x => x.Codigo == SessionSelleRio.ConfiguracaoTipoNota.CST_COFINS).FirstOrDefault(),
-                    TipoCalculo = SessionSelleRio.ConfiguracaoTipoNota.TipoCalculoCOFINS,
-                    Aliquota = SessionSelleRio.ConfiguracaoTipoNota.AliquotaCOFINS,
+                    CST = _listaCstPisCofins.Where(x => x.Codigo == SessionMisterChef.ConfiguracaoTipoNota.CST_COFINS).FirstOrDefault(),
+                    TipoCalculo = SessionMisterChef.ConfiguracaoTipoNota.TipoCalculoCOFINS,
+                    Aliquota = SessionMisterChef.ConfiguracaoTipoNota.AliquotaCOFINS,
                 };
 
                 if (item.COFINS.CST == null)
@@ -201,9 +200,9 @@ namespace NFe.Business
                 // Only CSOSN codes 101 and 900 take the store's credit rate, and only when that
                 // rate is positive. It goes into Aliquota, while AliquotaICMS keeps the product
                 // tax.
-                if ((item.Produto.CstCsosn == "101" || item.Produto.CstCsosn == "900") && SessionSelleRio.LojaLogada.AliquotaCreditoSimplesNacional > 0)
+                if ((item.Produto.CstCsosn == "101" || item.Produto.CstCsosn == "900") && SessionMisterChef.LojaLogada.AliquotaCreditoSimplesNacional > 0)
                 {
-                    item.ICMS.Aliquota = SessionSelleRio.LojaLogada.AliquotaCreditoSimplesNacional;
+                    item.ICMS.Aliquota = SessionMisterChef.LojaLogada.AliquotaCreditoSimplesNacional;
                 }
             }
             else
@@ -250,11 +249,11 @@ namespace NFe.Business
         {
             // When the invoice type is not taxed, CST or CSOSN and CFOP come from the invoice
             // type, and the product's rates are not used.
-            if (SessionSelleRio.ConfiguracaoTipoNota.CSOSN)
+            if (SessionMisterChef.ConfiguracaoTipoNota.CSOSN)
             {
                 item.ICMS = new ICMSSimplesNacionalDTO
                 {
-                    CSOSN = _listaCsosn.Where(x => x.Codigo == SessionSelleRio.ConfiguracaoTipoNota.CstCsosn).FirstOrDefault()
+                    CSOSN = _listaCsosn.Where(x => x.Codigo == SessionMisterChef.ConfiguracaoTipoNota.CstCsosn).FirstOrDefault()
                 };
 
                 if (((ICMSSimplesNacionalDTO)item.ICMS).CSOSN == null)
@@ -264,7 +263,7 @@ namespace NFe.Business
             {
                 item.ICMS = new ICMSRegimeNormalDTO
                 {
-                    CST = _listaCst.Where(x => x.Codigo == SessionSelleRio.ConfiguracaoTipoNota.CstCsosn).FirstOrDefault()
+                    CST = _listaCst.Where(x => x.Codigo == SessionMisterChef.ConfiguracaoTipoNota.CstCsosn).FirstOrDefault()
                 };
 
                 if (((ICMSRegimeNormalDTO)item.ICMS).CST == null)
@@ -273,7 +272,7 @@ namespace NFe.Business
 
             // Replaces the product CFOP with the invoice type's taxed CFOP after it is adjusted
             // for the destination state.
-            item.Produto.CFOP = _listaCfop.Where(x => x.Codigo == ObterCFOPInterestadual(SessionSelleRio.ConfiguracaoTipoNota.CFOPTributado)).FirstOrDefault();
+            item.Produto.CFOP = _listaCfop.Where(x => x.Codigo == ObterCFOPInterestadual(SessionMisterChef.ConfiguracaoTipoNota.CFOPTributado)).FirstOrDefault();
 
             return item;
         }
@@ -355,7 +354,7 @@ namespace NFe.Business
         private string ObterCFOPInterestadual(string codigoCFOP)
         {
             // Adjusts the CFOP for the destination state and the store's state.
-            string CFOP = SessionSelleRio.ComCLS.VerificaCFOPItem(codigoCFOP, SessionSelleRio.UfDestinatario, SessionSelleRio.LojaLogada.Endereco.UF);
+            string CFOP = SessionMisterChef.ComCLS.VerificaCFOPItem(codigoCFOP, SessionMisterChef.UfDestinatario, SessionMisterChef.LojaLogada.Endereco.UF);
             return CFOP;
         }
     }

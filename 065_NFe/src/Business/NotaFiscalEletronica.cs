@@ -14,7 +14,7 @@ namespace NFe.Business
 
     using NFe.Enum;
     using NFe.Util;
-    using ClassesSelleRioNet;
+    using ClassesMisterChefNet;
 
     public class NotaFiscalEletronica : EmissorEletronico.Business.NotaFiscalEletronica
     {
@@ -100,12 +100,12 @@ namespace NFe.Business
                     // The transparency text is built only when the option is explicitly true.
                     // Otherwise an empty string is passed, and the stamp ends with "Info:<text> "
                     // plus nothing after it.
-                    if (Util.SessionSelleRio.ConfiguracaoEmissaoNFe.ApresentarTextoLeiOlhoNoImposto_NFe == true)
+                    if (Util.SessionMisterChef.ConfiguracaoEmissaoNFe.ApresentarTextoLeiOlhoNoImposto_NFe == true)
                     {
                         // Tax source and key come from the first item only. This throws if the
                         // note has no items, and the catch below then rolls back. Decimal commas
                         // are turned into dots, so "12,50" becomes "12.50".
-                        textoOlhoNoImposto = NFe.Util.SessionSelleRio.ComCLS.TextoComplementarOlhoNoImposto(
+                        textoOlhoNoImposto = NFe.Util.SessionMisterChef.ComCLS.TextoComplementarOlhoNoImposto(
                             notaDTO.Totais.ValorTributosFederais.ToString(),
                             notaDTO.Totais.ValorTributosEstaduais.ToString(),
                             notaDTO.Totais.ValorTributosMunicipais.ToString(),
@@ -202,7 +202,7 @@ namespace NFe.Business
 
             // The note number is read for the selected store. The access key below is built from
             // the DTO, so the number and the numeric code must be set before GerarChaveAcesso.
-            var numeroNotaFiscal = m_serviceCadastroData.ObterNumeroNfe(SessionSelleRio.CodigoLojaSelecionada);
+            var numeroNotaFiscal = m_serviceCadastroData.ObterNumeroNfe(SessionMisterChef.CodigoLojaSelecionada);
             nfe.DadosNotaFiscalEletronica.NumeroNotaFiscalEletronica = numeroNotaFiscal;
 
             // XmlUtil keeps its own copy of the numeric code, and the key generation reads it.
@@ -324,11 +324,11 @@ namespace NFe.Business
             // to the configuration take effect on the next note.
             return new XmlNFe
             {
-                Ambiente = SessionSelleRio.ConfiguracaoEmissaoNFe.Ambiente,
-                AssinarXML = SessionSelleRio.ConfiguracaoEmissaoNFe.AssinarXMLNFe,
-                NomeCertificado = SessionSelleRio.ConfiguracaoEmissaoNFe.NomeCertificado,
-                VersaoLayout = SessionSelleRio.ConfiguracaoEmissaoNFe.VersaoLayout,
-                ApresentarTextoLeiOlhoNoImposto_NFe = SessionSelleRio.ConfiguracaoEmissaoNFe.ApresentarTextoLeiOlhoNoImposto_NFe
+                Ambiente = SessionMisterChef.ConfiguracaoEmissaoNFe.Ambiente,
+                AssinarXML = SessionMisterChef.ConfiguracaoEmissaoNFe.AssinarXMLNFe,
+                NomeCertificado = SessionMisterChef.ConfiguracaoEmissaoNFe.NomeCertificado,
+                VersaoLayout = SessionMisterChef.ConfiguracaoEmissaoNFe.VersaoLayout,
+                ApresentarTextoLeiOlhoNoImposto_NFe = SessionMisterChef.ConfiguracaoEmissaoNFe.ApresentarTextoLeiOlhoNoImposto_NFe
             };
         }
 

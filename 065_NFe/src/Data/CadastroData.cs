@@ -3,7 +3,7 @@ using System.Collections.Generic;
 using System.Linq;
 using System.Text;
 using NFe.Data;
-using ClassesSelleRioNet.Configuracoes;
+using ClassesMisterChefNet.Configuracoes;
 using System.Data;
 using EmissorEletronico.Common;
 using System.Data.SqlClient;
@@ -340,9 +340,9 @@ namespace NFe.Data
                 // PIS and COFINS rates are filled only when the session holds an invoice-type
                 // configuration marked as taxed. Otherwise both rates keep their defaults.
                 // Tributado.Value throws when that flag is null.
-                if (SessionSelleRio.ConfiguracaoTipoNota != null)
+                if (SessionMisterChef.ConfiguracaoTipoNota != null)
                 {
-                    if (SessionSelleRio.ConfiguracaoTipoNota.Tributado.Value)
+                    if (SessionMisterChef.ConfiguracaoTipoNota.Tributado.Value)
                     {
                         // With VALOR the fixed amount per unit is read from the _VALOR column. Any
                         // other or unset type falls back to the percentage column.
@@ -806,27 +806,27 @@ namespace NFe.Data
 
             SqlCommand cmd = cn.m_conn.CreateCommand();
 
-            if (SessionSelleRio.CodigoUsuarioLogado != 9999)
+            if (SessionMisterChef.CodigoUsuarioLogado != 9999)
             {
-                int loja = SessionSelleRio.CodigoUsuarioLogado;
+                int loja = SessionMisterChef.CodigoUsuarioLogado;
                 StringBuilder sbSQL = new StringBuilder();
                 sbSQL.AppendFormat("SELECT [membro de perfil] FROM [funcionários] WHERE [código funcionário] = {0} AND [loja] = {1}",
-                                                                                   SessionSelleRio.CodigoUsuarioLogado,
-                                                                          SessionSelleRio.ComCLS.ConfigUsuarioLoja);
+                                                                                   SessionMisterChef.CodigoUsuarioLogado,
+                                                                          SessionMisterChef.ComCLS.ConfigUsuarioLoja);
 
-                SessionSelleRio.ComCLS.ProcuraCampos1(("membro de perfil"), Config.ConexaoDados, sbSQL.ToString(), false);
+                SessionMisterChef.ComCLS.ProcuraCampos1(("membro de perfil"), Config.ConexaoDados, sbSQL.ToString(), false);
 
                 // When the user belongs to a profile, that profile's access rows decide the
                 // visible stores instead of the user's own rows.
-                if (SessionSelleRio.ComCLS.C_decCampo(SessionSelleRio.ComCLS.Retorno1) != 0)
+                if (SessionMisterChef.ComCLS.C_decCampo(SessionMisterChef.ComCLS.Retorno1) != 0)
                 {
-                    loja = SessionSelleRio.ComCLS.C_intCampo(SessionSelleRio.ComCLS.Retorno1);
+                    loja = SessionMisterChef.ComCLS.C_intCampo(SessionMisterChef.ComCLS.Retorno1);
                 }
 
                 sbSQL.Clear();
                 sbSQL.AppendFormat("SELECT TOP {0} * ", quantidadeMultilojas);
                 sbSQL.Append("FROM [Lojas] L ");
-                sbSQL.AppendFormat("INNER JOIN [loja_usuario] LU ON L.[Código Loja] = lu.[Loja] AND LU.[usuario] = {0} ", SessionSelleRio.CodigoUsuarioLogado);
+                sbSQL.AppendFormat("INNER JOIN [loja_usuario] LU ON L.[Código Loja] = lu.[Loja] AND LU.[usuario] = {0} ", SessionMisterChef.CodigoUsuarioLogado);
                 sbSQL.AppendFormat("INNER JOIN [Funcionários Acesso] FA ON FA.[CÓDIGO FUNCIONÁRIO] = {0} ", loja);
                 sbSQL.Append("WHERE FA.Tela = 'NFE' ");
                 sbSQL.AppendFormat("AND FA.[CÓDIGO FUNCIONÁRIO] = {0} ", loja);

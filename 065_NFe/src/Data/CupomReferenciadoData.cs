@@ -251,11 +251,11 @@ namespace NFe.Data
             produto.PermiteVendaFracionada = Convert.ToBoolean(row["permitir venda fracionada"].ToString());
             produto.NaoExibirNoCardapio = Convert.ToBoolean(row["Não Exibir no Cardápio"]);
 
-            if (NFe.Util.SessionSelleRio.ConfiguracaoTipoNota != null)
+            if (NFe.Util.SessionMisterChef.ConfiguracaoTipoNota != null)
             {
                 // The ICMS fields are read only when a note-type configuration exists and is
                 // flagged as taxed. .Value throws if that flag is null.
-                if (NFe.Util.SessionSelleRio.ConfiguracaoTipoNota.Tributado.Value)
+                if (NFe.Util.SessionMisterChef.ConfiguracaoTipoNota.Tributado.Value)
                 {
                     // A null CSOSN column is treated as false, but any non-null text other than
                     // "True" or "False" throws.
@@ -271,11 +271,11 @@ namespace NFe.Data
                     produto.CstCsosn = row["CST_CSOSN"].ToString();
                 }
             }
-            if (NFe.Util.SessionSelleRio.ConfiguracaoTipoNota != null)
+            if (NFe.Util.SessionMisterChef.ConfiguracaoTipoNota != null)
             {
                 // The PIS/COFINS fields are filled only when the configuration marks them as
                 // taxed.
-                if (NFe.Util.SessionSelleRio.ConfiguracaoTipoNota.TributadoPISCOFINS.Value)
+                if (NFe.Util.SessionMisterChef.ConfiguracaoTipoNota.TributadoPISCOFINS.Value)
                 {
                     // PIS
                     if (row["PIS_TIPO_CALCULO"].ToString() == "VALOR")

@@ -4,7 +4,7 @@ namespace NFe.Data
     using System.Collections.Generic;
     using NFe.Util;
 
-    using ClassesSelleRioNet.Configuracoes;
+    using ClassesMisterChefNet.Configuracoes;
     using EmissorEletronico.Common;
 
     public class EstoqueData
@@ -20,9 +20,9 @@ namespace NFe.Data
             {
                 // An enum value of 0 sends the quantity negated and any other value sends it
                 // unchanged. For example, a quantity of 2.5 with value 0 is sent as "-2.5".
-                SessionSelleRio.ComCLS.VerificaBaixaEstoque(Config.ConexaoDados.ToString(),
+                SessionMisterChef.ComCLS.VerificaBaixaEstoque(Config.ConexaoDados.ToString(),
                     false, item.Produto.Codigo.ToString(), (item.Quantidade * ((int)_tipoMovimentacaoEstoque == 0 ? -1 : 1)).ToString(), string.Empty, string.Empty,
-                            SessionSelleRio.CodigoLojaSelecionada.ToString(), false, false, DateTime.Now.ToShortDateString().ToString(), false, false, false, false, false, true);
+                            SessionMisterChef.CodigoLojaSelecionada.ToString(), false, false, DateTime.Now.ToShortDateString().ToString(), false, false, false, false, false, true);
             }
 
         }

@@ -7,19 +7,14 @@ using EmissorEletronico.Enum;
 using DevExpress.XtraEditors;
 using System.Windows.Forms;
 using EmissorEletronico.Common.Tributos;
-using EmissorEletronico.Data.Process;
-using nfeProc;
-using EmissorEletronico.Common.Tributos.PIS;
 
-using DevExpress.XtraEditors.Otimizacoes;
 using RenroNex.Extensions;
-using ClassesSelleRioNet.Configuracoes;
+using ClassesMisterChefNet.Configuracoes;
 using NFe.Util;
 using System.Windows.Forms.VisualStyles;
 using System.Data.SqlClient;
 using System.Data;
 using System.Drawing.Imaging;
-using EmissorEletronico.Integracao.ArquivosPDV;
 
 namespace NFe.Data
 {
@@ -128,7 +123,7 @@ namespace NFe.Data
 
             parametro = new SqlParameter("@Operador", SqlDbType.NVarChar);
             // The operator is taken from Config.ConfigUsuarioNome. The referenced coupon insert
-            // uses SessionSelleRio.NomeUsuarioLogado instead.
+            // uses SessionMisterChef.NomeUsuarioLogado instead.
             parametro.Value = Config.ConfigUsuarioNome;
             comando.Parameters.Add(parametro);
 
@@ -274,7 +269,7 @@ namespace NFe.Data
             comando.Parameters.Add(parametro);
 
             parametro = new SqlParameter("@Operador", SqlDbType.NVarChar);
-            parametro.Value = SessionSelleRio.NomeUsuarioLogado;
+            parametro.Value = SessionMisterChef.NomeUsuarioLogado;
             comando.Parameters.Add(parametro);
 
             parametro = new SqlParameter("@GuidVenda", SqlDbType.UniqueIdentifier);
@@ -316,7 +311,7 @@ namespace NFe.Data
                 && item.Emissao.HasValue)
             {
                 parametro = new SqlParameter("@codigoFornecedor", SqlDbType.Int);
-                parametro.Value = SessionSelleRio.CodigoLojaSelecionada;
+                parametro.Value = SessionMisterChef.CodigoLojaSelecionada;
                 comando.Parameters.Add(parametro);
             }
             else
@@ -358,7 +353,7 @@ namespace NFe.Data
             comando.Parameters.Add(parametro);
 
             parametro = new SqlParameter("@loja", SqlDbType.Int);
-            parametro.Value = SessionSelleRio.CodigoLojaSelecionada;
+            parametro.Value = SessionMisterChef.CodigoLojaSelecionada;
             comando.Parameters.Add(parametro);
 
             parametro = new SqlParameter("@ChaveAcesso", SqlDbType.NVarChar);
@@ -850,7 +845,7 @@ namespace NFe.Data
                 comando.Parameters.Add(parametro);
 
                 parametro = new SqlParameter("@Nº_Loja_25", SqlDbType.Int);
-                parametro.Value = (SessionSelleRio.CodigoLojaSelecionada);
+                parametro.Value = (SessionMisterChef.CodigoLojaSelecionada);
                 comando.Parameters.Add(parametro);
 
                 parametro = new SqlParameter("@Cupom_Fiscal_26", SqlDbType.Bit);
@@ -1420,7 +1415,7 @@ namespace NFe.Data
                 #endregion
 
                 parametro = new SqlParameter("@CodigoLoja", SqlDbType.Int);
-                parametro.Value = SessionSelleRio.CodigoLojaSelecionada;
+                parametro.Value = SessionMisterChef.CodigoLojaSelecionada;
                 comando.Parameters.Add(parametro);
 
                 parametro = new SqlParameter("@Operador", SqlDbType.NVarChar);
@@ -1452,7 +1447,7 @@ namespace NFe.Data
             comando.CommandType = CommandType.StoredProcedure;
 
             var parametro = new SqlParameter("@LOJA", SqlDbType.Int);
-            parametro.Value = SessionSelleRio.CodigoLojaSelecionada;
+            parametro.Value = SessionMisterChef.CodigoLojaSelecionada;
             comando.Parameters.Add(parametro);
 
             conexao.ExecutaComando(comando);

@@ -7,13 +7,10 @@ using System.Drawing;
 using NFe.Util;
 using RenroNex.Extensions;
 using EmissorEletronico.Enum;
-using RenroNex.MessageBox;
-using ClassesMisterChefNet.Validacao;
 using EmissorEletronico.Common;
 using Controles;
 using ClassesMisterChefNet.Configuracoes;
 using NFe.Paginas;
-using ClassesMisterChefNet.retaguarda.nfe.Devolucao;
 
 namespace NFe.UserControls
 {

@@ -80,7 +80,7 @@ namespace NFe.UserControls
             emitente.InscricaoEstadual = txtInscricaoEstadual.Text;
             // Loja comes from the session code, which the combo handler keeps in step with the
             // selection.
-            emitente.Loja = Util.SessionSelleRio.CodigoLojaSelecionada.ToString();
+            emitente.Loja = Util.SessionMisterChef.CodigoLojaSelecionada.ToString();
             return emitente;
         }
 
@@ -117,9 +117,9 @@ namespace NFe.UserControls
             if (cboLojaEmitente.SelectedIndex > -1)
             {
                 carregarEmitente((EmissorEletronico.Common.EmitenteDTO)cboLojaEmitente.SelectedItem);
-                Util.SessionSelleRio.CodigoLojaSelecionada = ((EmissorEletronico.Common.EmitenteDTO)cboLojaEmitente.SelectedItem).Codigo.Value;
-                Util.SessionSelleRio.CarregarConfiguracaoEmissaoNFe();
-                OnRecarregaDadosNfe(Util.SessionSelleRio.CodigoLojaSelecionada);
+                Util.SessionMisterChef.CodigoLojaSelecionada = ((EmissorEletronico.Common.EmitenteDTO)cboLojaEmitente.SelectedItem).Codigo.Value;
+                Util.SessionMisterChef.CarregarConfiguracaoEmissaoNFe();
+                OnRecarregaDadosNfe(Util.SessionMisterChef.CodigoLojaSelecionada);
 
 
             }
@@ -135,11 +135,11 @@ namespace NFe.UserControls
             m_Cadastro = new Cadastro();
             cboLojaEmitente.ValueMember = "Codigo";
             cboLojaEmitente.DisplayMember = "IdentificacaoEmitente";
-            cboLojaEmitente.DataSource = m_Cadastro.ObterEmitentes(Util.SessionSelleRio.QuantidadeMultiloja);
-            cboLojaEmitente.SelectedValue = Util.SessionSelleRio.EmitentePadrao.Codigo;
+            cboLojaEmitente.DataSource = m_Cadastro.ObterEmitentes(Util.SessionMisterChef.QuantidadeMultiloja);
+            cboLojaEmitente.SelectedValue = Util.SessionMisterChef.EmitentePadrao.Codigo;
             // Forces the session code to the default emitter, or 0 when it has no code. This does
             // not reload the issuing settings.
-            Util.SessionSelleRio.CodigoLojaSelecionada = (Util.SessionSelleRio.EmitentePadrao.Codigo == null) ? 0 : Util.SessionSelleRio.EmitentePadrao.Codigo.Value;
+            Util.SessionMisterChef.CodigoLojaSelecionada = (Util.SessionMisterChef.EmitentePadrao.Codigo == null) ? 0 : Util.SessionMisterChef.EmitentePadrao.Codigo.Value;
 
         }
 

@@ -1,7 +1,6 @@
 using System;
 using ClassesMisterChefNet.Configuracoes;
 using EmissorEletronico.Common;
-using EmissorEletronico.Repository.InvoiceRepository;
 using NFe.Business;
 
 namespace NFe.Util

@@ -1,6 +1,5 @@
 using System.Collections.Generic;
 using EmissorEletronico.Common;
-using EmissorEletronico.Repository.InvoiceRepository;
 
 namespace NFe.Util
 {
