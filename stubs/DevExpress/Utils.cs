@@ -174,3 +174,9 @@ namespace DevExpress.Utils
         public static void Apply(AppearanceObject appearance, AppearanceDefault info) => appearance.Assign(info);
     }
 }
+
+// The namespace 061 imports (using DevExpress.Utils.Drawing); the states a painted element takes.
+namespace DevExpress.Utils.Drawing
+{
+    [Flags] public enum ObjectState { Normal = 0, Hot = 1, Pressed = 2, Disabled = 4, Selected = 8 }
+}
