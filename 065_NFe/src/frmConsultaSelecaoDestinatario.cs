@@ -140,10 +140,10 @@ namespace NFe
             switch (criterio.Key)
             {
                 case CriterioPesquisaDestinatarioEnum.CPF:
-                    this.txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.Cpf;
+                    this.txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.CPF;
                     break;
                 case CriterioPesquisaDestinatarioEnum.CNPJ:
-                    this.txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.Cnpj;
+                    this.txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.CNPJ;
                     break;
                 default:
                     this.txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.Inteiro;

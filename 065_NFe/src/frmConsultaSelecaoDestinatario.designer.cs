@@ -809,7 +809,7 @@ namespace NFe
             // txtBuscaRapida
             // 
             this.txtBuscaRapida.AutoCompletar = Controles.TextoNumerico.SimNao.Nao;
-            this.txtBuscaRapida.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Office;
+            this.txtBuscaRapida.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Nenhum;
             this.txtBuscaRapida.EnterTab = Controles.TextoNumerico.SimNao.Sim;
             this.txtBuscaRapida.Foco = Controles.TextoNumerico.TipoGotFocus.Todos;
             this.txtBuscaRapida.Font = new System.Drawing.Font("Arial", 16F, System.Drawing.FontStyle.Bold);

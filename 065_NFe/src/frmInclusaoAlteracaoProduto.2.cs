@@ -432,7 +432,7 @@ namespace NFe
             this.txtPisDinheiroDinheiro.Text = string.Empty;
             this.txtPisBaseCalculo.Text = string.Empty;
             this.txtPisAliquotaPercentual.Enabled = (this.cboPisTipoCalculo.SelectedItem != null) && (((TipoCalculoEnum) this.cboPisTipoCalculo.SelectedValue) == TipoCalculoEnum.Percentual);
-            this.txtPisDinheiroDinheiro.Enabled = (this.cboPisTipoCalculo.SelectedItem != null) && (((TipoCalculoEnum) this.cboPisTipoCalculo.SelectedValue) == TipoCalculoEnum.Dinheiro);
+            this.txtPisDinheiroDinheiro.Enabled = (this.cboPisTipoCalculo.SelectedItem != null) && (((TipoCalculoEnum) this.cboPisTipoCalculo.SelectedValue) == TipoCalculoEnum.Valor);
         }
 
         private void configurarTipoCalculoCofins()
@@ -441,7 +441,7 @@ namespace NFe
             this.txtCofinsAliquotaDinheiro.Text = string.Empty;
             this.txtCofinsBaseCalculo.Text = string.Empty;
             this.txtCofinsAliquotaPercentual.Enabled = (this.cboCofinsTipoCalculo.SelectedItem != null) && (((TipoCalculoEnum) this.cboCofinsTipoCalculo.SelectedValue) == TipoCalculoEnum.Percentual);
-            this.txtCofinsAliquotaDinheiro.Enabled = (this.cboCofinsTipoCalculo.SelectedItem != null) && (((TipoCalculoEnum) this.cboCofinsTipoCalculo.SelectedValue) == TipoCalculoEnum.Dinheiro);
+            this.txtCofinsAliquotaDinheiro.Enabled = (this.cboCofinsTipoCalculo.SelectedItem != null) && (((TipoCalculoEnum) this.cboCofinsTipoCalculo.SelectedValue) == TipoCalculoEnum.Valor);
         }
 
         /// <summary>
@@ -467,7 +467,7 @@ namespace NFe
                 }
                 // For a code with no fiscal data the base is locked and emptied along with the
                 // total, so popularPIS reads a zero base.
-                if (selectedItem.ObrigatoriedadeInformacoesFiscais == global::EmissorEletronico.Enum.ImposicaoEnum.NAOTEM)
+                if (selectedItem.ObrigatoriedadeInformacoesFiscais == global::EmissorEletronico.Enum.ImposicaoEnum.Bloqueado)
                 {
                     this.txtPisBaseCalculo.Enabled = false;
                     this.txtPisBaseCalculo.Text = string.Empty;
@@ -498,7 +498,7 @@ namespace NFe
                 {
                     this.cboCofinsTipoCalculo.SelectedValue = selectedItem.TipoCalculoPadrao;
                 }
-                if (selectedItem.ObrigatoriedadeInformacoesFiscais == global::EmissorEletronico.Enum.ImposicaoEnum.NAOTEM)
+                if (selectedItem.ObrigatoriedadeInformacoesFiscais == global::EmissorEletronico.Enum.ImposicaoEnum.Bloqueado)
                 {
                     this.txtCofinsBaseCalculo.Enabled = false;
                     this.txtCofinsBaseCalculo.Text = string.Empty;

@@ -26,7 +26,7 @@ namespace NFe
             if (cst == null)
                 return;
 
-            if (cst.ObrigatoriedadeBaseCalculo == ImposicaoEnum.NaoExiste)
+            if (cst.ObrigatoriedadeBaseCalculo == ImposicaoEnum.Bloqueado)
             {
                 txtICMSNormalBaseCalculo.Enabled = false;
                 txtICMSNormalBaseCalculo.Text = string.Empty;
@@ -34,7 +34,7 @@ namespace NFe
             else
                 txtICMSNormalBaseCalculo.Enabled = true;
 
-            if (cst.ObrigatoriedadeReducaoBaseCalculo == ImposicaoEnum.NaoExiste)
+            if (cst.ObrigatoriedadeReducaoBaseCalculo == ImposicaoEnum.Bloqueado)
             {
                 txtICMSNormalReducao.Enabled = false;
                 txtICMSNormalReducao.Text = string.Empty;
@@ -42,7 +42,7 @@ namespace NFe
             else
                 txtICMSNormalReducao.Enabled = true;
 
-            if (cst.ObrigatoriedadeAliquota == ImposicaoEnum.NaoExiste)
+            if (cst.ObrigatoriedadeAliquota == ImposicaoEnum.Bloqueado)
             {
                 txtICMSNormalAliquota.Enabled = false;
                 txtICMSNormalAliquota.Text = string.Empty;
@@ -60,7 +60,7 @@ namespace NFe
         {
             var csosn = (CsosnDTO)cboICMSSimplesCSOSN.SelectedItem;
 
-            if (csosn.ObrigatoriedadeAliquotaCredito == ImposicaoEnum.NaoExiste)
+            if (csosn.ObrigatoriedadeAliquotaCredito == ImposicaoEnum.Bloqueado)
             {
                 txtICMSSimplesAliquota.Enabled = false;
                 txtICMSSimplesAliquota.Text = string.Empty;
@@ -69,7 +69,7 @@ namespace NFe
                 txtICMSSimplesAliquota.Enabled = true;
 
 
-            if (csosn.ObrigatoriedadeCreditoICMS == ImposicaoEnum.NaoExiste)
+            if (csosn.ObrigatoriedadeCreditoICMS == ImposicaoEnum.Bloqueado)
             {
                 txtICMSSimplesCredito.Enabled = false;
                 txtICMSSimplesCredito.Text = string.Empty;
@@ -90,7 +90,7 @@ namespace NFe
             // The store's default credit rate applies only to ME and EPP regimes, and only when
             // the CSOSN asks for it. It is written after the enable and clear steps above.
             if (csosn.PadraoAliquotaCreditoLoja &&
-                (Regime == RegimeEnum.ME || Regime == RegimeEnum.EPP))
+                (Regime == RegimeEnum.SimplesNacional || Regime == RegimeEnum.SimplesNacionalExcesso))
             {
                 txtICMSSimplesAliquota.Text = SessionMisterChef.LojaLogada.AliquotaCreditoSimplesNacional.ToString(FORMATACAO_VALOR);
             }
@@ -113,7 +113,7 @@ namespace NFe
             // above zero is present in either the normal or the Simples ICMS field. Both base
             // fields receive the item total. Their TextChanged handlers then recompute the final
             // base and the ICMS amount.
-            if (cst.CalculoAutomatico == CalculoAutomaticoEnum.EmTodosOsCasos || (cst.CalculoAutomatico == CalculoAutomaticoEnum.Depende && (txtICMSNormalAliquota.Text.ToDecimal() > 0 || txtICMSSimplesAliquotaICMS.Text.ToDecimal() > 0)))
+            if (cst.CalculoAutomatico == CalculoAutomaticoEnum.Sempre || (cst.CalculoAutomatico == CalculoAutomaticoEnum.ComAliquotaPreenchida && (txtICMSNormalAliquota.Text.ToDecimal() > 0 || txtICMSSimplesAliquotaICMS.Text.ToDecimal() > 0)))
             {
                 txtICMSNormalBaseCalculo.Text = ItemNFeAtual.ValorTotal.ToString(FORMATACAO_VALOR);
                 txtICMSSimplesBaseCalculoICMS.Text = ItemNFeAtual.ValorTotal.ToString(FORMATACAO_VALOR);
@@ -147,7 +147,7 @@ namespace NFe
 
                 var tipoCalculo = (TipoCalculoEnum)cboPisTipoCalculo.SelectedValue;
 
-                if (cst.CalculoAutomatico == CalculoAutomaticoEnum.EmTodosOsCasos || (cst.CalculoAutomatico == CalculoAutomaticoEnum.Depende && ((tipoCalculo == TipoCalculoEnum.Percentual&& txtPisAliquotaPercentual.Text.ToDecimal() > 0) || (tipoCalculo == TipoCalculoEnum.Dinheiro && txtPisDinheiroDinheiro.Text.ToDecimal() > 0))))
+                if (cst.CalculoAutomatico == CalculoAutomaticoEnum.Sempre || (cst.CalculoAutomatico == CalculoAutomaticoEnum.ComAliquotaPreenchida && ((tipoCalculo == TipoCalculoEnum.Percentual&& txtPisAliquotaPercentual.Text.ToDecimal() > 0) || (tipoCalculo == TipoCalculoEnum.Valor && txtPisDinheiroDinheiro.Text.ToDecimal() > 0))))
                 {
                     if (tipoCalculo == TipoCalculoEnum.Percentual)
                         txtPisBaseCalculo.Text = valorTotal.ToString(FORMATACAO_VALOR);
@@ -190,7 +190,7 @@ namespace NFe
 
                 var tipoCalculo = (TipoCalculoEnum)cboCofinsTipoCalculo.SelectedValue;
 
-                if (cst.CalculoAutomatico == CalculoAutomaticoEnum.EmTodosOsCasos || (cst.CalculoAutomatico == CalculoAutomaticoEnum.Depende && ((tipoCalculo == TipoCalculoEnum.Percentual && txtCofinsAliquotaPercentual.Text.ToDecimal() > 0) || (tipoCalculo == TipoCalculoEnum.Dinheiro && txtCofinsAliquotaDinheiro.Text.ToDecimal() > 0))))
+                if (cst.CalculoAutomatico == CalculoAutomaticoEnum.Sempre || (cst.CalculoAutomatico == CalculoAutomaticoEnum.ComAliquotaPreenchida && ((tipoCalculo == TipoCalculoEnum.Percentual && txtCofinsAliquotaPercentual.Text.ToDecimal() > 0) || (tipoCalculo == TipoCalculoEnum.Valor && txtCofinsAliquotaDinheiro.Text.ToDecimal() > 0))))
                 {
                     if (tipoCalculo == TipoCalculoEnum.Percentual)
                         txtCofinsBaseCalculo.Text = valorTotal.ToString(FORMATACAO_VALOR);
@@ -239,11 +239,11 @@ namespace NFe
         /// </summary>
         private void atualizarValorBasePorQuantidade(decimal oldValue, decimal newValue)
         {
-            if (cboPisTipoCalculo.SelectedValue != null && (TipoCalculoEnum)cboPisTipoCalculo.SelectedValue == TipoCalculoEnum.Dinheiro)
+            if (cboPisTipoCalculo.SelectedValue != null && (TipoCalculoEnum)cboPisTipoCalculo.SelectedValue == TipoCalculoEnum.Valor)
                 if (txtPisBaseCalculo.Text.ToDecimal() == 0 || txtPisBaseCalculo.Text.ToDecimal() == oldValue)
                     preenchimentoAutomaticoBaseCalculoPIS(ItemNFeAtual.ValorTotal, newValue);
 
-            if (cboCofinsTipoCalculo.SelectedValue != null && (TipoCalculoEnum)cboCofinsTipoCalculo.SelectedValue == TipoCalculoEnum.Dinheiro)
+            if (cboCofinsTipoCalculo.SelectedValue != null && (TipoCalculoEnum)cboCofinsTipoCalculo.SelectedValue == TipoCalculoEnum.Valor)
                 if (txtCofinsBaseCalculo.Text.ToDecimal() == 0 || txtCofinsBaseCalculo.Text.ToDecimal() == oldValue)
                     preenchimentoAutomaticoBaseCalculoCOFINS(ItemNFeAtual.ValorTotal, newValue);
 

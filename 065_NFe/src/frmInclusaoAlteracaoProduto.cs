@@ -147,8 +147,8 @@ namespace NFe
                 m_regime = value;
                 // A null regime makes both comparisons true, so the normal-regime CST group and
                 // the simples CSOSN group are both shown until a regime is set.
-                ExibirCST = (Regime != RegimeEnum.SIMPLES_NACIONAL);
-                ExibirCSOSN = (Regime != RegimeEnum.NORMAL);
+                ExibirCST = (Regime != RegimeEnum.SimplesNacional);
+                ExibirCSOSN = (Regime != RegimeEnum.RegimeNormal);
             }
         }
         private Boolean ExibirCST { get { return gbTributosNormal.Visible; } set { gbTributosNormal.Visible = value; } }
@@ -243,10 +243,10 @@ namespace NFe
         private void carregarCombosTributo()
         {
             cboProdutoTributo.DataSource = new List<TributacaoEnumListItem>() {
-                                                                                new TributacaoEnumListItem(TributacaoEnum.NI, TributacaoEnum.NI.GetEnumDescription()),
-                                                                                new TributacaoEnumListItem(TributacaoEnum.I,TributacaoEnum.I.GetEnumDescription()),
-                                                                                new TributacaoEnumListItem(TributacaoEnum.F,TributacaoEnum.F.GetEnumDescription()),
-                                                                                new TributacaoEnumListItem(TributacaoEnum.NT, TributacaoEnum.NT.GetEnumDescription())};
+                                                                                new TributacaoEnumListItem(TributacaoEnum.Tributado, TributacaoEnum.Tributado.GetEnumDescription()),
+                                                                                new TributacaoEnumListItem(TributacaoEnum.Isento,TributacaoEnum.Isento.GetEnumDescription()),
+                                                                                new TributacaoEnumListItem(TributacaoEnum.SubstituicaoTributaria,TributacaoEnum.SubstituicaoTributaria.GetEnumDescription()),
+                                                                                new TributacaoEnumListItem(TributacaoEnum.NaoTributado, TributacaoEnum.NaoTributado.GetEnumDescription())};
             // Starts with nothing selected so a tax type must be chosen explicitly.
             cboProdutoTributo.SelectedIndex = -1;
         }
@@ -264,12 +264,12 @@ namespace NFe
         private void carregarComboTipoCalculo()
         {
             cboPisTipoCalculo.DataSource = new List<TipoCalculoListItem>() {
-                                                                            new TipoCalculoListItem(TipoCalculoEnum.PORCENTAGEM, TipoCalculoEnum.PORCENTAGEM.GetEnumDescription()),
-                                                                            new TipoCalculoListItem(TipoCalculoEnum.VALOR, TipoCalculoEnum.VALOR.GetEnumDescription())};
+                                                                            new TipoCalculoListItem(TipoCalculoEnum.Percentual, TipoCalculoEnum.Percentual.GetEnumDescription()),
+                                                                            new TipoCalculoListItem(TipoCalculoEnum.Valor, TipoCalculoEnum.Valor.GetEnumDescription())};
 
             cboCofinsTipoCalculo.DataSource = new List<TipoCalculoListItem>() {
-                                                                            new TipoCalculoListItem(TipoCalculoEnum.PORCENTAGEM, TipoCalculoEnum.PORCENTAGEM.GetEnumDescription()),
-                                                                            new TipoCalculoListItem(TipoCalculoEnum.VALOR, TipoCalculoEnum.VALOR.GetEnumDescription())};
+                                                                            new TipoCalculoListItem(TipoCalculoEnum.Percentual, TipoCalculoEnum.Percentual.GetEnumDescription()),
+                                                                            new TipoCalculoListItem(TipoCalculoEnum.Valor, TipoCalculoEnum.Valor.GetEnumDescription())};
 
             // Set twice in a row, as also done in limparCampos for both calculation-type combos.
             cboPisTipoCalculo.SelectedIndex = -1;
@@ -294,10 +294,10 @@ namespace NFe
             listaCst.Insert(0, new CstDTO()
             {
                 Codigo = "",
-                CalculoAutomatico = CalculoAutomaticoEnum.DesconsiderarCalculo,
-                ObrigatoriedadeBaseCalculo = ImposicaoEnum.Facultado,
-                ObrigatoriedadeReducaoBaseCalculo=ImposicaoEnum.Facultado,
-                ObrigatoriedadeAliquota=ImposicaoEnum.Facultado
+                CalculoAutomatico = CalculoAutomaticoEnum.Nunca,
+                ObrigatoriedadeBaseCalculo = ImposicaoEnum.Opcional,
+                ObrigatoriedadeReducaoBaseCalculo=ImposicaoEnum.Opcional,
+                ObrigatoriedadeAliquota=ImposicaoEnum.Opcional
             });
             // Runs after the blank entry is inserted, so every CST loaded from the service sits at
             // index 1 or above.
@@ -359,7 +359,7 @@ namespace NFe
 
                 // Stock is considered only when the configuration receives goods and the document
                 // is an electronic invoice.
-                Boolean considerarEstoqueMercadoria = Configuracao.RealizarRecebimento && TipoDocumento == TipoDocumentoEnum.NotaFiscalEletronica;
+                Boolean considerarEstoqueMercadoria = Configuracao.RealizarRecebimento && TipoDocumento == TipoDocumentoEnum.Saida;
 
                 // Works on a clone so the current item is changed only through carregarItemNFe
                 // after the lookup succeeds.

@@ -367,8 +367,8 @@ namespace NFe
             this.txtCaixaECF.BackColor = System.Drawing.Color.White;
             this.txtCaixaECF.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Cor;
             this.txtCaixaECF.EnterTab = Controles.TextoNumerico.SimNao.Não;
-            this.txtCaixaECF.Foco = Controles.TextoNumerico.TipoGotFocus.Primeira;
-            this.txtCaixaECF.Formatacao = Controles.TextoNumerico.TipoFormatacao.SomenteNumerico_Inteiro;
+            this.txtCaixaECF.Foco = Controles.TextoNumerico.TipoGotFocus.PrimeiroDoTexto;
+            this.txtCaixaECF.Formatacao = Controles.TextoNumerico.TipoFormatacao.Somente_Inteiro;
             this.txtCaixaECF.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Padrao;
             this.txtCaixaECF.Location = new System.Drawing.Point(101, 126);
             this.txtCaixaECF.MaxLength = 3;
@@ -422,7 +422,7 @@ namespace NFe
             this.txtModelo.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Cor;
             this.txtModelo.Enabled = false;
             this.txtModelo.EnterTab = Controles.TextoNumerico.SimNao.Não;
-            this.txtModelo.Foco = Controles.TextoNumerico.TipoGotFocus.Primeira;
+            this.txtModelo.Foco = Controles.TextoNumerico.TipoGotFocus.PrimeiroDoTexto;
             this.txtModelo.Formatacao = Controles.TextoNumerico.TipoFormatacao.Normal;
             this.txtModelo.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Padrao;
             this.txtModelo.Location = new System.Drawing.Point(366, 68);
@@ -446,8 +446,8 @@ namespace NFe
             this.txtNumeroCOO.BackColor = System.Drawing.Color.White;
             this.txtNumeroCOO.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Cor;
             this.txtNumeroCOO.EnterTab = Controles.TextoNumerico.SimNao.Não;
-            this.txtNumeroCOO.Foco = Controles.TextoNumerico.TipoGotFocus.Primeira;
-            this.txtNumeroCOO.Formatacao = Controles.TextoNumerico.TipoFormatacao.SomenteNumerico_Inteiro;
+            this.txtNumeroCOO.Foco = Controles.TextoNumerico.TipoGotFocus.PrimeiroDoTexto;
+            this.txtNumeroCOO.Formatacao = Controles.TextoNumerico.TipoFormatacao.Somente_Inteiro;
             this.txtNumeroCOO.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Padrao;
             this.txtNumeroCOO.Location = new System.Drawing.Point(101, 68);
             this.txtNumeroCOO.MaxLength = 6;
@@ -470,7 +470,7 @@ namespace NFe
             this.txtNumeroSerieECF.BackColor = System.Drawing.Color.White;
             this.txtNumeroSerieECF.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Cor;
             this.txtNumeroSerieECF.EnterTab = Controles.TextoNumerico.SimNao.Não;
-            this.txtNumeroSerieECF.Foco = Controles.TextoNumerico.TipoGotFocus.Primeira;
+            this.txtNumeroSerieECF.Foco = Controles.TextoNumerico.TipoGotFocus.PrimeiroDoTexto;
             this.txtNumeroSerieECF.Formatacao = Controles.TextoNumerico.TipoFormatacao.Normal;
             this.txtNumeroSerieECF.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Padrao;
             this.txtNumeroSerieECF.Location = new System.Drawing.Point(101, 20);
@@ -508,7 +508,7 @@ namespace NFe
             this.txtEmitente.BackColor = System.Drawing.Color.White;
             this.txtEmitente.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Cor;
             this.txtEmitente.EnterTab = Controles.TextoNumerico.SimNao.Não;
-            this.txtEmitente.Foco = Controles.TextoNumerico.TipoGotFocus.Primeira;
+            this.txtEmitente.Foco = Controles.TextoNumerico.TipoGotFocus.PrimeiroDoTexto;
             this.txtEmitente.ForeColor = System.Drawing.Color.Navy;
             this.txtEmitente.Formatacao = Controles.TextoNumerico.TipoFormatacao.Normal;
             this.txtEmitente.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Padrao;

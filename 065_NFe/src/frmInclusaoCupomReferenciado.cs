@@ -83,7 +83,7 @@ namespace NFe
         {
             List<Util.TipoEmissaoListItem> lista = new List<Util.TipoEmissaoListItem>()
             {
-                new Util.TipoEmissaoListItem(TipoEmissaoEnum.Propria, TipoEmissaoEnum.Propria.GetEnumDescription()),
+                new Util.TipoEmissaoListItem(TipoEmissaoEnum.EmissaoPropria, TipoEmissaoEnum.EmissaoPropria.GetEnumDescription()),
                 new Util.TipoEmissaoListItem(TipoEmissaoEnum.Terceiros, TipoEmissaoEnum.Terceiros.GetEnumDescription())
             };
 
@@ -113,7 +113,7 @@ namespace NFe
 
             // Third-party issue: the Tag is rebuilt as a FornecedorDTO, because popularCupom casts
             // the Tag to that type when the receipt is saved again.
-            if (cupom.Emitente.Codigo != null && cupom.Emissao != TipoEmissaoEnum.Propria)
+            if (cupom.Emitente.Codigo != null && cupom.Emissao != TipoEmissaoEnum.EmissaoPropria)
             {
                 FornecedorDTO fornecedor = new FornecedorDTO();
 
@@ -131,7 +131,7 @@ namespace NFe
                 txtEmitente.Text = cupom.Emitente.RazaoSocial;
             }
 
-            else if (cupom.Emitente.Codigo != null && cupom.Emissao == TipoEmissaoEnum.Propria)
+            else if (cupom.Emitente.Codigo != null && cupom.Emissao == TipoEmissaoEnum.EmissaoPropria)
             {
                 // For an own issue the Tag holds only the code. popularCupom never reads the Tag
                 // in this case, because it takes the session emitter instead.
@@ -146,7 +146,7 @@ namespace NFe
         private void carregarDadosIniciais()
         {
             m_service = new DocumentoReferenciado();
-            txtModelo.Text = ModeloNotaFiscalEletronicaEnum.CupomFiscal.GetEnumDescription();
+            txtModelo.Text = ModeloNotaFiscalEletronicaEnum.Modelo2D.GetEnumDescription();
             ListaCupom = new List<CupomReferenciadoDTO>();
             ListaCuponsNotaFiscalEletronica = new List<CupomReferenciadoDTO>();
             carregarComboTipoEmissao();
@@ -158,7 +158,7 @@ namespace NFe
         {
             // SelectedItem is checked first because the handler also fires when the selection is
             // reset to -1, where the cast of SelectedValue would fail.
-            if (cboEmissao.SelectedItem != null && ((TipoEmissaoEnum)cboEmissao.SelectedValue) == TipoEmissaoEnum.Propria)
+            if (cboEmissao.SelectedItem != null && ((TipoEmissaoEnum)cboEmissao.SelectedValue) == TipoEmissaoEnum.EmissaoPropria)
             {
                 limparFornecedor();
                 txtEmitente.Text = SessionMisterChef.EmitentePadrao.RazaoSocial;
@@ -254,7 +254,7 @@ namespace NFe
             // Masked or empty text is converted with ToInt, so an empty field reaches the
             // validator as whatever ToInt returns, not as an error here.
             cupom.NumeroCOO = txtNumeroCOO.Text.ToInt();
-            cupom.Modelo = ModeloNotaFiscalEletronicaEnum.CupomFiscal;
+            cupom.Modelo = ModeloNotaFiscalEletronicaEnum.Modelo2D;
             cupom.DataEmissao = dteDataEmissao.DateTime;
             cupom.NumeroECF = txtNumeroECF.Text.ToInt();
             cupom.CaixaECF = txtCaixaECF.Text.ToInt();
@@ -266,7 +266,7 @@ namespace NFe
             // For an own issue the emitter always comes from the session default, whatever
             // txtEmitente holds. If nothing is selected in the combo, Emissao keeps the DTO's
             // default value.
-            if (cupom.Emissao ==  TipoEmissaoEnum.Propria)
+            if (cupom.Emissao ==  TipoEmissaoEnum.EmissaoPropria)
             {
                 cupom.Emitente =  SessionMisterChef.EmitentePadrao;
             }

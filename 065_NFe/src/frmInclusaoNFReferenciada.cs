@@ -83,7 +83,7 @@ namespace NFe
         {
             cboEmissao.DataSource = new List<TipoEmissaoListItem>()
             {
-                new TipoEmissaoListItem(TipoEmissaoEnum.Propria, TipoEmissaoEnum.Propria.GetEnumDescription()),
+                new TipoEmissaoListItem(TipoEmissaoEnum.EmissaoPropria, TipoEmissaoEnum.EmissaoPropria.GetEnumDescription()),
                 new TipoEmissaoListItem(TipoEmissaoEnum.Terceiros, TipoEmissaoEnum.Terceiros.GetEnumDescription())
             };
             // No preselection, so the user must pick the issue type explicitly.
@@ -130,10 +130,10 @@ namespace NFe
                 case TipoNfReferenciadaEnum.NotaFiscal:
                     radioListTipo.SelectedIndex = 1; //NF Papel
                     break;
-                case TipoNfReferenciadaEnum.NfProdutor:
+                case TipoNfReferenciadaEnum.NotaFiscalProdutor:
                     radioListTipo.SelectedIndex = 2; //NF Produtor Rural
                     break;
-                case TipoNfReferenciadaEnum.NotaFiscalEletronica:
+                case TipoNfReferenciadaEnum.Nfe:
                     radioListTipo.SelectedIndex = 0; //NFe
                     break;
                 default:
@@ -147,7 +147,7 @@ namespace NFe
             {
                 // For the own company the Tag holds only the numeric code. For a supplier it holds
                 // a FornecedorDTO, which popularNF casts back.
-                if (nf.Emissao == TipoEmissaoEnum.Propria && nf.Emissao != null)
+                if (nf.Emissao == TipoEmissaoEnum.EmissaoPropria && nf.Emissao != null)
                 {
                     txtEmitente.Tag = nf.Emitente.Codigo.Value;
                     txtEmitente.Text = nf.Emitente.RazaoSocial;
@@ -200,7 +200,7 @@ namespace NFe
         /// </summary>
         private void controlaEmitenteTipoEmissao()
         {
-            if (cboEmissao.SelectedItem != null && (TipoEmissaoEnum)cboEmissao.SelectedValue == TipoEmissaoEnum.Propria)
+            if (cboEmissao.SelectedItem != null && (TipoEmissaoEnum)cboEmissao.SelectedValue == TipoEmissaoEnum.EmissaoPropria)
             {
                 limparFornecedor();
                 txtEmitente.Text = SessionMisterChef.EmitentePadrao.RazaoSocial;
@@ -238,7 +238,7 @@ namespace NFe
                 default:
                     txtChaveAcesso.Text = string.Empty;
                     txtChaveAcesso.Enabled = false;
-                    txtModelo.Text = ModeloNotaFiscalEletronicaEnum.Produtor.GetEnumDescription();
+                    txtModelo.Text = ModeloNotaFiscalEletronicaEnum.Modelo04.GetEnumDescription();
                     break;
             }
         }
@@ -317,13 +317,13 @@ namespace NFe
                 switch (radioListTipo.SelectedIndex)
                 {
                     case 0:
-                        nf.Tipo = TipoNfReferenciadaEnum.NotaFiscalEletronica;
+                        nf.Tipo = TipoNfReferenciadaEnum.Nfe;
                         break;
                     case 1:
                         nf.Tipo = TipoNfReferenciadaEnum.NotaFiscal;
                         break;
                     case 2:
-                        nf.Tipo = TipoNfReferenciadaEnum.NfProdutor;
+                        nf.Tipo = TipoNfReferenciadaEnum.NotaFiscalProdutor;
                         break;
 
                     default:
@@ -343,7 +343,7 @@ namespace NFe
             }
 
             // Own issue always takes the session's default issuer, ignoring the Tag.
-            if (nf.Emissao == TipoEmissaoEnum.Propria && nf.Emissao != null)
+            if (nf.Emissao == TipoEmissaoEnum.EmissaoPropria && nf.Emissao != null)
             {
                 nf.Emitente = SessionMisterChef.EmitentePadrao;
             }

@@ -150,7 +150,7 @@ namespace NFe
         private void carregarDadosIniciais()
         {
             this.m_service = new Business.NotaFiscalEletronica();
-            this.m_serviceItemNFe = new Business.ItemNotaFiscalEletronica(FinalidadeEnum.Normal);
+            this.m_serviceItemNFe = new Business.ItemNotaFiscalEletronica(FinalidadeEnum.NFeNormal);
             this.m_serviceCadastro = new Cadastro();
             this.carregarEmitente();
             this.carregarTipoNota();
@@ -712,14 +712,14 @@ namespace NFe
             dadosNotaFiscalEletronicaDTO1.DataEmissao = new System.DateTime(((long)(0)));
             dadosNotaFiscalEletronicaDTO1.DataSaidaEntrada = new System.DateTime(((long)(0)));
             dadosNotaFiscalEletronicaDTO1.Devolucao = null;
-            dadosNotaFiscalEletronicaDTO1.IndicadorOperacaoCosumidorFinal = EmissorEletronico.Enum.IndicadorOperacaoCosumidorFinalEnum.Normal;
+            dadosNotaFiscalEletronicaDTO1.IndicadorOperacaoCosumidorFinal = EmissorEletronico.Enum.IndicadorOperacaoCosumidorFinalEnum.Nao;
             dadosNotaFiscalEletronicaDTO1.IndicadorPresencial = EmissorEletronico.Enum.IndicadorPresencialEnum.NaoSeAplica;
             dadosNotaFiscalEletronicaDTO1.NaturezaOperacao = "";
             dadosNotaFiscalEletronicaDTO1.NumeroNotaFiscalEletronica = 0;
             dadosNotaFiscalEletronicaDTO1.Regime = EmissorEletronico.Enum.RegimeEnum.RegimeNormal;
             dadosNotaFiscalEletronicaDTO1.Serie = "";
             dadosNotaFiscalEletronicaDTO1.TipoDocumento = EmissorEletronico.Enum.TipoDocumentoEnum.Entrada;
-            dadosNotaFiscalEletronicaDTO1.TipoEmissao = EmissorEletronico.Enum.TipoEmissaoNota.Normal;
+            dadosNotaFiscalEletronicaDTO1.TipoEmissao = EmissorEletronico.Enum.TipoEmissaoNota.EmissaoNormal;
             dadosNotaFiscalEletronicaDTO1.VersaoProduto = null;
             this.ucDadosNFe.DadosNfe = dadosNotaFiscalEletronicaDTO1;
             this.ucDadosNFe.Dock = System.Windows.Forms.DockStyle.Fill;
@@ -795,7 +795,7 @@ namespace NFe
             destinatarioRemetenteCompletoDTO1.InscricaoEstadual = "";
             destinatarioRemetenteCompletoDTO1.Loja = "0";
             destinatarioRemetenteCompletoDTO1.RazaoSocial = "";
-            destinatarioRemetenteCompletoDTO1.TipoDestinatario = EmissorEletronico.Enum.TipoDestinatarioEnum.PessoaFisica;
+            destinatarioRemetenteCompletoDTO1.TipoDestinatario = EmissorEletronico.Enum.TipoDestinatarioEnum.Cliente;
             this.ucDestinatarioRemetente1.DestinatarioRemetente = destinatarioRemetenteCompletoDTO1;
             this.ucDestinatarioRemetente1.Dock = System.Windows.Forms.DockStyle.Fill;
             this.ucDestinatarioRemetente1.Location = new System.Drawing.Point(0, 0);

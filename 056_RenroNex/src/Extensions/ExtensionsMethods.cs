@@ -155,6 +155,17 @@ namespace RenroNex.Extensions
         }
 
         /// <summary>
+        /// The member of T whose description (GetEnumDescription) is the text, or null when none is.
+        /// </summary>
+        public static T? ToEnumNullableByDescripton<T>(this string value) where T : struct
+        {
+            foreach (System.Enum membro in System.Enum.GetValues(typeof(T)))
+                if (membro.GetEnumDescription() == value)
+                    return (T)(object)membro;
+            return null;
+        }
+
+        /// <summary>
         /// The member's [AmbientValue] as T, or the member's name when it has none.
         /// </summary>
         public static T GetEnumAmbientValue<T>(this System.Enum value)

@@ -36,7 +36,7 @@ namespace NFe.Business
             if (nota.Configuracao == null)
             {
                 lista.Add(new DetalheErroNFe() { Descricao = Resource.MGS_ConfiguracoesObrigatorio,
-                    Tipo = TipoErroEnum.Error, Modulo = ModuloNFeEnum.Configuracao });
+                    Tipo = TipoErroEnum.Erro, Modulo = ModuloNFeEnum.Configuracoes });
                 return lista;
             }
 
@@ -52,8 +52,8 @@ namespace NFe.Business
                         {
                             Campo = CamposNFeEnum.CancelarContasPagar,
                             Descricao = Resource.MGS_CancelamentoContasAPagarTipoNota,
-                            Tipo = TipoErroEnum.Error,
-                            Modulo = ModuloNFeEnum.Configuracao
+                            Tipo = TipoErroEnum.Erro,
+                            Modulo = ModuloNFeEnum.Configuracoes
                         });
                 }
 
@@ -65,8 +65,8 @@ namespace NFe.Business
                         {
                             Campo = CamposNFeEnum.EfetuarCreditoContaCliente,
                             Descricao = Resource.MGS_EfetuarCreditoContaClienteTipoNota,
-                            Tipo = TipoErroEnum.Error,
-                            Modulo = ModuloNFeEnum.Configuracao
+                            Tipo = TipoErroEnum.Erro,
+                            Modulo = ModuloNFeEnum.Configuracoes
                         });
                 }
 
@@ -79,9 +79,9 @@ namespace NFe.Business
                     {
                         lista.Add(new DetalheErroNFe()
                         {
-                            Campo = CamposNFeEnum.CodigoCFOPItem,
+                            Campo = CamposNFeEnum.CFOP,
                             Descricao = string.Format(Resource.MSG_ProdutoCFOPInvalidoPorFinalidade, item.Produto.Codigo, item.Produto.Descricao),
-                            Tipo = TipoErroEnum.Error,
+                            Tipo = TipoErroEnum.Erro,
                             Modulo = ModuloNFeEnum.Produto
                         });
                     }
@@ -91,14 +91,14 @@ namespace NFe.Business
                 // needs no referenced document.
                 List<ItemNotaFiscalEletronicaDTO> lisLista = nota.Itens.Where(x => listaExcecao.Contains(x.Produto.CFOP.Codigo) == false).ToList();
 
-                if (nota.DadosNotaFiscalEletronica.Finalidade == FinalidadeEnum.Devolucao
+                if (nota.DadosNotaFiscalEletronica.Finalidade == FinalidadeEnum.NFeDevolucaoRetorno
                     && nota.DocumentosReferenciado.Count <= 0 && lisLista.Count > 0)
                 {
                     lista.Add(new DetalheErroNFe()
                     {
                         Campo = CamposNFeEnum.DocsReferenciados,
                         Descricao = Resource.MSG_ValidacaoDocsReferenciadosObrigatorio,
-                        Tipo = TipoErroEnum.Error,
+                        Tipo = TipoErroEnum.Erro,
                         Modulo = ModuloNFeEnum.DocsReferenciados
                     });
                 }
@@ -123,9 +123,9 @@ namespace NFe.Business
                     {
                         lista.Add(new DetalheErroNFe()
                         {
-                            Campo = CamposNFeEnum.CodigoCFOPItem,
+                            Campo = CamposNFeEnum.CFOP,
                             Descricao = string.Format(Resource.MSG_ProdutoCFOPDigitoInicialInvalido),
-                            Tipo = TipoErroEnum.Error,
+                            Tipo = TipoErroEnum.Erro,
                             Modulo = ModuloNFeEnum.Produto
                         });
                         break;
@@ -146,9 +146,9 @@ namespace NFe.Business
                     {
                         lista.Add(new DetalheErroNFe()
                         {
-                            Campo = CamposNFeEnum.CodigoCFOPItem,
+                            Campo = CamposNFeEnum.CFOP,
                             Descricao = Resource.MSG_CFOPInterestadualInformadoEmOperacaoEstadual,
-                            Tipo = TipoErroEnum.Error,
+                            Tipo = TipoErroEnum.Erro,
                             Modulo = ModuloNFeEnum.Produto
                         });
                     }

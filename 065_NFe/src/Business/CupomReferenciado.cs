@@ -35,7 +35,7 @@ namespace NFe.Business
             Tributo objTributo = new Tributo();
             // A single helper with Normal purpose is reused for every item, whatever the invoice's
             // own purpose.
-            ItemNotaFiscalEletronica objItemNota = new ItemNotaFiscalEletronica(EmissorEletronico.Enum.FinalidadeEnum.Normal);
+            ItemNotaFiscalEletronica objItemNota = new ItemNotaFiscalEletronica(EmissorEletronico.Enum.FinalidadeEnum.NFeNormal);
 
             for (int i = 0; i < listaItens.Count; i++)
             {
@@ -58,7 +58,7 @@ namespace NFe.Business
                     && listaItens[i].PIS.TipoCalculo.Value == EmissorEletronico.Enum.TipoCalculoEnum.Percentual && listaItens[i].PIS.Aliquota > 0)
                     listaItens[i].PIS.BaseCalculo = listaItens[i].ValorLiquido;
                 else if (listaItens[i].PIS != null && listaItens[i].PIS.TipoCalculo.HasValue
-                    && listaItens[i].PIS.TipoCalculo.Value == EmissorEletronico.Enum.TipoCalculoEnum.Quantidade && listaItens[i].PIS.Aliquota > 0)
+                    && listaItens[i].PIS.TipoCalculo.Value == EmissorEletronico.Enum.TipoCalculoEnum.Valor && listaItens[i].PIS.Aliquota > 0)
                     listaItens[i].PIS.BaseCalculo = listaItens[i].Quantidade;
 
                 //COFINS
@@ -66,7 +66,7 @@ namespace NFe.Business
                     && listaItens[i].COFINS.TipoCalculo.Value == EmissorEletronico.Enum.TipoCalculoEnum.Percentual && listaItens[i].COFINS.Aliquota > 0)
                     listaItens[i].COFINS.BaseCalculo = listaItens[i].ValorLiquido;
                 else if (listaItens[i].COFINS != null && listaItens[i].COFINS.TipoCalculo.HasValue
-                    && listaItens[i].COFINS.TipoCalculo.Value == EmissorEletronico.Enum.TipoCalculoEnum.Quantidade && listaItens[i].COFINS.Aliquota > 0)
+                    && listaItens[i].COFINS.TipoCalculo.Value == EmissorEletronico.Enum.TipoCalculoEnum.Valor && listaItens[i].COFINS.Aliquota > 0)
                     listaItens[i].COFINS.BaseCalculo = listaItens[i].Quantidade;
 
                 // Totalling runs after the bases are set so totals use them; PIS and COFINS with

@@ -25,8 +25,8 @@ namespace NFe.Business
                     {
                         Campo = CamposNFeEnum.DataSaidaEntrada,
                         Descricao = Resource.MGS_CampoObrigatorio,
-                        Tipo = TipoErroEnum.Error,
-                        Modulo = ModuloNFeEnum.NotaFiscalEletronica
+                        Tipo = TipoErroEnum.Erro,
+                        Modulo = ModuloNFeEnum.DadosNotaFiscalEletronica
                     });
                 }
                 else if (dados.DataSaidaEntrada.Value.Date < DateTime.Now.Date)
@@ -35,8 +35,8 @@ namespace NFe.Business
                     {
                         Campo = CamposNFeEnum.DataSaidaEntrada,
                         Descricao = Resource.MGS_DataEntradaSaidaInvalida,
-                        Tipo = TipoErroEnum.Error,
-                        Modulo = ModuloNFeEnum.NotaFiscalEletronica
+                        Tipo = TipoErroEnum.Erro,
+                        Modulo = ModuloNFeEnum.DadosNotaFiscalEletronica
                     });
                 }
             }

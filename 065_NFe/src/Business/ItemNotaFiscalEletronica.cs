@@ -62,8 +62,8 @@ namespace NFe.Business
 
             // Any tax type other than IcmsSt, including null, becomes IcmsNormal. This changes the
             // loaded product object itself.
-            if (produto.Tributo == null || produto.Tributo != TributacaoEnum.IcmsSt)
-                produto.Tributo = TributacaoEnum.IcmsNormal;
+            if (produto.Tributo == null || produto.Tributo != TributacaoEnum.SubstituicaoTributaria)
+                produto.Tributo = TributacaoEnum.Tributado;
 
             item.Produto = produto;
             item = this.preencherDadosPadraoConfiguracaoTipoNota(item);
@@ -75,8 +75,8 @@ namespace NFe.Business
         { 
             ItemNotaFiscalEletronicaDTO item = new ItemNotaFiscalEletronicaDTO();
 
-            if (produto.Tributo == null || produto.Tributo != TributacaoEnum.IcmsSt)
-                produto.Tributo = TributacaoEnum.IcmsNormal;
+            if (produto.Tributo == null || produto.Tributo != TributacaoEnum.SubstituicaoTributaria)
+                produto.Tributo = TributacaoEnum.Tributado;
 
             item.Produto = produto;
 
@@ -287,10 +287,10 @@ namespace NFe.Business
             {
                 listaDetalheErro.Add(new DetalheErroNFe
                 {
-                    Campo = CamposNFeEnum.TributoNCM,
+                    Campo = CamposNFeEnum.NCM,
                     Descricao = Resource.MSG_NCMQuantidadeInvalida,
                     Tipo = TipoErroEnum.Erro,
-                    Modulo = ModuloNFeEnum.ItemProdutoServico
+                    Modulo = ModuloNFeEnum.Produto
                 });				
             }
 
@@ -307,7 +307,7 @@ namespace NFe.Business
                 // optional but a base reduction is set, or a rate and a positive total are both
                 // set. With an optional CST, a 12% rate and a zero total, no error is added.
                 if ((icms.CST.ObrigatoriedadeBaseCalculo == ImposicaoEnum.Obrigatorio ||
-                                    (icms.CST.ObrigatoriedadeBaseCalculo == ImposicaoEnum.Facultativo &&
+                                    (icms.CST.ObrigatoriedadeBaseCalculo == ImposicaoEnum.Opcional &&
                                     (icms.ReducaoBaseCalculo.GetDefaultIfNullable() > 0 ||
                                      (icms.Aliquota.GetDefaultIfNullable() > 0 && icms.ValorTotal > 0))))
 
@@ -315,10 +315,10 @@ namespace NFe.Business
                 {
                     listaDetalheErro.Add(new DetalheErroNFe
                     {
-                        Campo = CamposNFeEnum.ICMSBaseCalculo,
+                        Campo = CamposNFeEnum.BaseCalculoICMS,
                         Descricao = Resource.MGS_CampoObrigatorio,
                         Tipo = TipoErroEnum.Erro,
-                        Modulo = ModuloNFeEnum.ItemProdutoServico
+                        Modulo = ModuloNFeEnum.Produto
                     });			
                 }
             }
@@ -340,10 +340,10 @@ namespace NFe.Business
                 {
                     listaDetalheErro.Add(new DetalheErroNFe
                     {
-                        Campo = CamposNFeEnum.ICMSBaseCalculo,
+                        Campo = CamposNFeEnum.BaseCalculoICMS,
                         Descricao = Resource.MGS_CampoObrigatorio,
                         Tipo = TipoErroEnum.Erro,
-                        Modulo = ModuloNFeEnum.ItemProdutoServico
+                        Modulo = ModuloNFeEnum.Produto
                     });                                    
                 } 
             }

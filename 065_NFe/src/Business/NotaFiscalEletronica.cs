@@ -170,11 +170,11 @@ namespace NFe.Business
             {
                 if (item.PIS == null)
                 {
-                    item.PIS = new PisDTO { CST = new PisCofinsCstDTO { Codigo = "01", Grupo = GrupoPisCofinsEnum.Outras }, TipoCalculo = TipoCalculoEnum.Percentual };
+                    item.PIS = new PisDTO { CST = new PisCofinsCstDTO { Codigo = "01", Grupo = GrupoPisCofinsEnum.Outros }, TipoCalculo = TipoCalculoEnum.Percentual };
                 }
                 if (item.COFINS == null)
                 {
-                    item.COFINS = new CofinsDTO { CST = new PisCofinsCstDTO { Codigo = "01", Grupo = GrupoPisCofinsEnum.Outras }, TipoCalculo = TipoCalculoEnum.Percentual };
+                    item.COFINS = new CofinsDTO { CST = new PisCofinsCstDTO { Codigo = "01", Grupo = GrupoPisCofinsEnum.Outros }, TipoCalculo = TipoCalculoEnum.Percentual };
                 }
             }
         }
@@ -185,7 +185,7 @@ namespace NFe.Business
         /// </summary>
         private void movimentarEstoque(List<ItemNotaFiscalEletronicaDTO> itens, TipoDocumentoEnum tipoDocumento)
         {
-            TipoMovimentacaoEstoque tipo = tipoDocumento == TipoDocumentoEnum.Nfe ?
+            TipoMovimentacaoEstoque tipo = tipoDocumento == TipoDocumentoEnum.Saida ?
                 TipoMovimentacaoEstoque.Saida : TipoMovimentacaoEstoque.Entrada;
 
             m_serviceEstoque.MovimentarEstoque(itens, tipo);
@@ -248,10 +248,10 @@ namespace NFe.Business
             // Only TipoDoc 0 sets the document type. Other values leave whatever type the note
             // already had.
             if (configuracao.TipoDoc == 0)
-                nfe.DadosNotaFiscalEletronica.TipoDocumento = TipoDocumentoEnum.Nfe;
+                nfe.DadosNotaFiscalEletronica.TipoDocumento = TipoDocumentoEnum.Saida;
 
             nfe.DadosNotaFiscalEletronica.IndicadorPresencial = IndicadorPresencialEnum.OperacaoPresencial;
-            nfe.DadosNotaFiscalEletronica.IndicadorOperacaoCosumidorFinal = IndicadorOperacaoCosumidorFinalEnum.Sim;
+            nfe.DadosNotaFiscalEletronica.IndicadorOperacaoCosumidorFinal = IndicadorOperacaoCosumidorFinalEnum.ConsumidorFinal;
 
             // A zero or null purpose means a normal note. Any other value is cast straight to
             // FinalidadeEnum without a range check.
@@ -349,7 +349,7 @@ namespace NFe.Business
             {
                 // Reverses movimentarEstoque: an Nfe put stock back in, any other type takes it
                 // out. The flag is cleared so a second rollback does not move stock again.
-                var tipoDocumento = nfe.DadosNotaFiscalEletronica.TipoDocumento.Value == TipoDocumentoEnum.Nfe ?
+                var tipoDocumento = nfe.DadosNotaFiscalEletronica.TipoDocumento.Value == TipoDocumentoEnum.Saida ?
                     TipoMovimentacaoEstoque.Entrada : TipoMovimentacaoEstoque.Saida;
 
                 m_serviceEstoque.MovimentarEstoque(nfe.Itens, tipoDocumento);
@@ -383,15 +383,15 @@ namespace NFe.Business
                 {
                     case '1':
                     case '5':
-                        nota.DadosNotaFiscalEletronica.IdentificacaoLocalDestino = IdentificacaoLocalDestinoEnum.Interna;
+                        nota.DadosNotaFiscalEletronica.IdentificacaoLocalDestino = IdentificacaoLocalDestinoEnum.OperacaoInterna;
                         break;
                     case '2':
                     case '6':
-                        nota.DadosNotaFiscalEletronica.IdentificacaoLocalDestino = IdentificacaoLocalDestinoEnum.Interestadual;
+                        nota.DadosNotaFiscalEletronica.IdentificacaoLocalDestino = IdentificacaoLocalDestinoEnum.OperacaoInterestadual;
                         break;
                     case '3':
                     case '7':
-                        nota.DadosNotaFiscalEletronica.IdentificacaoLocalDestino = IdentificacaoLocalDestinoEnum.Exterior;
+                        nota.DadosNotaFiscalEletronica.IdentificacaoLocalDestino = IdentificacaoLocalDestinoEnum.OperacaoComExterior;
                         break;
                     default:
                         break;

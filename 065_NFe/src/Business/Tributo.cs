@@ -57,7 +57,7 @@ namespace NFe.Business
             // non-Nfe types.
             char[] _cfopPermitidos = null;
 
-            if (tipo == TipoDocumentoEnum.Nfe)
+            if (tipo == TipoDocumentoEnum.Saida)
             {
                 _cfopPermitidos = new char[] { '1', '2', '3' };
             }
@@ -86,7 +86,7 @@ namespace NFe.Business
             // kept only when its Finalidade equals the given value exactly.
             char[] _cfopPermitidos = null;
 
-            if (tipo == TipoDocumentoEnum.Nfe)
+            if (tipo == TipoDocumentoEnum.Saida)
             {
                 _cfopPermitidos = new char[] { '1', '2', '3' };
             }

@@ -29,11 +29,11 @@ namespace NFe.Data
         public CadastroData()
         {
             m_tributos = new Dictionary<string, TributacaoEnum>();
-            m_tributos.Add("N", TributacaoEnum.ICMS);
-            m_tributos.Add("T", TributacaoEnum.ISSQN);
-            m_tributos.Add("F", TributacaoEnum.PIS);
-            m_tributos.Add("I", TributacaoEnum.COFINS);
-            m_tributos.Add("S", TributacaoEnum.PIS_COFINS);
+            m_tributos.Add("N", TributacaoEnum.NaoTributado);
+            m_tributos.Add("T", TributacaoEnum.Tributado);
+            m_tributos.Add("F", TributacaoEnum.SubstituicaoTributaria);
+            m_tributos.Add("I", TributacaoEnum.Isento);
+            m_tributos.Add("S", TributacaoEnum.Servico);
         }
 
         /// <summary>
@@ -66,12 +66,12 @@ namespace NFe.Data
             // other client type is Outros, whatever the registration holds.
             Func<TipoClienteEnum, string, IndicadorInscricaoEstadualDestinatarioEnum> _tratarIndicadorIEPadrao = (TipoClienteEnum tipoPessoa, string inscricaoEstadual) =>
                                                        {
-                                                           IndicadorInscricaoEstadualDestinatarioEnum indicador = IndicadorInscricaoEstadualDestinatarioEnum.Outros;
+                                                           IndicadorInscricaoEstadualDestinatarioEnum indicador = IndicadorInscricaoEstadualDestinatarioEnum.NaoContribuinte;
 
-                                                           if (tipoPessoa == TipoClienteEnum.PESSOA_JURIDICA)
+                                                           if (tipoPessoa == TipoClienteEnum.PessoaJuridica)
                                                            {
                                                                if (string.IsNullOrWhiteSpace(inscricaoEstadual) || inscricaoEstadual.ToUpper() == "ISENTA" || inscricaoEstadual.ToUpper() == "ISENTO" || inscricaoEstadual.ToUpper() == "PR")
-                                                                   indicador = IndicadorInscricaoEstadualDestinatarioEnum.Isento;
+                                                                   indicador = IndicadorInscricaoEstadualDestinatarioEnum.ContribuinteIsentoDeInscricaoNoCadastroDeContribuintesDoICMS;
                                                                else
                                                                    indicador = IndicadorInscricaoEstadualDestinatarioEnum.ContribuinteICMS;
                                                            }
@@ -307,21 +307,21 @@ namespace NFe.Data
                 // leaves the calculation type unset.
                 if (ds.Tables[0].Rows[0]["PIS_TIPO_CALCULO"].ToString() == "VALOR")
                 {
-                    produto.PISTipoCalculo = TipoCalculoEnum.VALOR;
+                    produto.PISTipoCalculo = TipoCalculoEnum.Valor;
                 }
                 else if (ds.Tables[0].Rows[0]["PIS_TIPO_CALCULO"].ToString() == "PERCENTUAL")
                 {
-                    produto.PISTipoCalculo = TipoCalculoEnum.PERCENTUAL;
+                    produto.PISTipoCalculo = TipoCalculoEnum.Percentual;
                 }
 
                 produto.CofinsCST = ds.Tables[0].Rows[0]["CST_COFINS"].ToString();
                 if (ds.Tables[0].Rows[0]["COFINS_TIPO_CALCULO"].ToString() == "VALOR")
                 {
-                    produto.CofinsTipoCalculo = TipoCalculoEnum.VALOR;
+                    produto.CofinsTipoCalculo = TipoCalculoEnum.Valor;
                 }
                 else if (ds.Tables[0].Rows[0]["COFINS_TIPO_CALCULO"].ToString() == "PERCENTUAL")
                 {
-                    produto.CofinsTipoCalculo = TipoCalculoEnum.PERCENTUAL;
+                    produto.CofinsTipoCalculo = TipoCalculoEnum.Percentual;
                 }
 
                 // A null CSOSN column means false. Any other value must be the text "True" or
@@ -346,7 +346,7 @@ namespace NFe.Data
                     {
                         // With VALOR the fixed amount per unit is read from the _VALOR column. Any
                         // other or unset type falls back to the percentage column.
-                        if (produto.PISTipoCalculo == TipoCalculoEnum.VALOR && produto.PISTipoCalculo != null)
+                        if (produto.PISTipoCalculo == TipoCalculoEnum.Valor && produto.PISTipoCalculo != null)
                         {
                             produto.PISAliquota = ds.Tables[0].Rows[0]["PIS_VALOR"].ToString().ToDecimal();
                         }
@@ -357,7 +357,7 @@ namespace NFe.Data
 
                         // Same rule for COFINS: VALOR reads the fixed amount, anything else reads
                         // the percentage.
-                        if (produto.CofinsTipoCalculo == TipoCalculoEnum.VALOR && produto.CofinsTipoCalculo != null)
+                        if (produto.CofinsTipoCalculo == TipoCalculoEnum.Valor && produto.CofinsTipoCalculo != null)
                         {
                             produto.CofinsAliquota = ds.Tables[0].Rows[0]["COFINS_VALOR"].ToString().ToDecimal();
                         }
@@ -614,17 +614,17 @@ namespace NFe.Data
                     {
                         if (dr["TipoCalculoPIS"].ToString() == "VALOR")
                         {
-                            config.TipoCalculoPIS = TipoCalculoEnum.VALOR;
+                            config.TipoCalculoPIS = TipoCalculoEnum.Valor;
                         }
                         else if (dr["TipoCalculoPIS"].ToString() == "PERCENTUAL")
                         {
-                            config.TipoCalculoPIS = TipoCalculoEnum.PERCENTUAL;
+                            config.TipoCalculoPIS = TipoCalculoEnum.Percentual;
                         }
                     }
                     // The rate is taken from the percentage column or from the fixed-value column,
                     // depending on the calculation type read just above. A missing or unknown type
                     // leaves AliquotaPIS unset, and a null value in the chosen column gives 0.
-                    if (config.TipoCalculoPIS == TipoCalculoEnum.PERCENTUAL && config.TipoCalculoPIS != null)
+                    if (config.TipoCalculoPIS == TipoCalculoEnum.Percentual && config.TipoCalculoPIS != null)
                     {
                         if (dr["AliquotaPISPer"] != DBNull.Value)
                         {
@@ -635,7 +635,7 @@ namespace NFe.Data
                             config.AliquotaPIS = 0.00m;
                         }
                     }
-                    else if (config.TipoCalculoPIS == TipoCalculoEnum.VALOR && config.TipoCalculoPIS != null)
+                    else if (config.TipoCalculoPIS == TipoCalculoEnum.Valor && config.TipoCalculoPIS != null)
                     {
                         if (dr["AliquotaPISValor"] != DBNull.Value)
                         {
@@ -659,16 +659,16 @@ namespace NFe.Data
                     {
                         if (dr["TipoCalculoCOFINS"].ToString() == "VALOR")
                         {
-                            config.TipoCalculoCOFINS = TipoCalculoEnum.VALOR;
+                            config.TipoCalculoCOFINS = TipoCalculoEnum.Valor;
                         }
                         else if (dr["TipoCalculoCOFINS"].ToString() == "PERCENTUAL")
                         {
-                            config.TipoCalculoCOFINS = TipoCalculoEnum.PERCENTUAL;
+                            config.TipoCalculoCOFINS = TipoCalculoEnum.Percentual;
                         }
                     }
                     // Same choice as for PIS: the percentage column or the fixed-value column,
                     // following the calculation type, with 0 when that column is null.
-                    if (config.TipoCalculoCOFINS == TipoCalculoEnum.PERCENTUAL && config.TipoCalculoCOFINS != null)
+                    if (config.TipoCalculoCOFINS == TipoCalculoEnum.Percentual && config.TipoCalculoCOFINS != null)
                     {
                         if (dr["AliquotaCOFINSPer"] != DBNull.Value)
                         {
@@ -679,7 +679,7 @@ namespace NFe.Data
                             config.AliquotaCOFINS = 0.00m;
                         }
                     }
-                    else if (config.TipoCalculoCOFINS == TipoCalculoEnum.VALOR && config.TipoCalculoCOFINS != null)
+                    else if (config.TipoCalculoCOFINS == TipoCalculoEnum.Valor && config.TipoCalculoCOFINS != null)
                     {
                         if (dr["AliquotaCOFINSValor"] != DBNull.Value)
                         {

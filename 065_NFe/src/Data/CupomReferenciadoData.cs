@@ -21,11 +21,11 @@ namespace NFe.Data
         public CupomReferenciadoData()
         {
             _tributos = new Dictionary<string, TributacaoEnum>();
-            _tributos.Add("N", TributacaoEnum.N);
-            _tributos.Add("T", TributacaoEnum.T);
-            _tributos.Add("F", TributacaoEnum.F);
-            _tributos.Add("I", TributacaoEnum.I);
-            _tributos.Add("S", TributacaoEnum.S);
+            _tributos.Add("N", TributacaoEnum.NaoTributado);
+            _tributos.Add("T", TributacaoEnum.Tributado);
+            _tributos.Add("F", TributacaoEnum.SubstituicaoTributaria);
+            _tributos.Add("I", TributacaoEnum.Isento);
+            _tributos.Add("S", TributacaoEnum.Servico);
         }
         /// <summary>
         /// Searches for receipts that can be referenced. Every filter is optional.
@@ -152,7 +152,7 @@ namespace NFe.Data
 
             List<ItemNotaFiscalEletronicaDTO> retorno = new List<ItemNotaFiscalEletronicaDTO>();
             // A single business object is reused to build every item, all with the Normal purpose.
-            ItemNotaFiscalEletronica itemNota = new NFe.Business.ItemNotaFiscalEletronica(FinalidadeEnum.Normal);
+            ItemNotaFiscalEletronica itemNota = new NFe.Business.ItemNotaFiscalEletronica(FinalidadeEnum.NFeNormal);
 
             // Only the first table of the result set is read, and an empty table returns an empty
             // list.

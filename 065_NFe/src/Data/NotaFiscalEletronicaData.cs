@@ -307,7 +307,7 @@ namespace NFe.Data
             // For a self-issued referenced invoice, the supplier is the selected store itself;
             // otherwise it is the referenced issuer's code. The HasValue test is redundant after
             // the GetValueOrDefault comparison whenever Propria is not the enum's default value.
-            if (item.Emissao.GetValueOrDefault() == TipoEmissaoEnum.Propria
+            if (item.Emissao.GetValueOrDefault() == TipoEmissaoEnum.EmissaoPropria
                 && item.Emissao.HasValue)
             {
                 parametro = new SqlParameter("@codigoFornecedor", SqlDbType.Int);
@@ -656,7 +656,7 @@ namespace NFe.Data
             // The inner assignment first stores the code into parametro.Value, then the outer
             // assignment overwrites it. The net result is the recipient code only for CupomFiscal
             // recipients, and null otherwise.
-            parametro.Value = (nfe.DestinatarioRemetente.TipoDestinatario != TipoDestinatarioEnum.CupomFiscal ? null : parametro.Value = (nfe.DestinatarioRemetente.Codigo));
+            parametro.Value = (nfe.DestinatarioRemetente.TipoDestinatario != TipoDestinatarioEnum.Loja ? null : parametro.Value = (nfe.DestinatarioRemetente.Codigo));
             comando.Parameters.Add(parametro);
 
             // Each payment column is the sum of that payment type. Credit and debit cards are
@@ -673,7 +673,7 @@ namespace NFe.Data
                 comando.Parameters.Add(parametro);
 
                 parametro = new SqlParameter("@Cartao", SqlDbType.Money);
-                parametro.Value = (nfe.Pagamentos.Where(a => a.Tipo == TipoFormaPagamentoEnum.CartaoCredito || a.Tipo == TipoFormaPagamentoEnum.CartaoDebito).Sum(a => a.Valor));
+                parametro.Value = (nfe.Pagamentos.Where(a => a.Tipo == TipoFormaPagamentoEnum.CartaoDeCredito || a.Tipo == TipoFormaPagamentoEnum.CartaoDeDebito).Sum(a => a.Valor));
                 comando.Parameters.Add(parametro);
 
                 parametro = new SqlParameter("@Ticket", SqlDbType.Money);
@@ -685,7 +685,7 @@ namespace NFe.Data
                 comando.Parameters.Add(parametro);
 
                 parametro = new SqlParameter("@Assinada", SqlDbType.Money);
-                parametro.Value = (nfe.Pagamentos.Where(a => a.Tipo == TipoFormaPagamentoEnum.NotaPromissoria).Sum(a => a.Valor));
+                parametro.Value = (nfe.Pagamentos.Where(a => a.Tipo == TipoFormaPagamentoEnum.Assinada).Sum(a => a.Valor));
                 comando.Parameters.Add(parametro);
 
                 parametro = new SqlParameter("@Cortesia", SqlDbType.Money);
@@ -929,7 +929,7 @@ namespace NFe.Data
 
                         // The rate goes to the fixed-value column when the calculation type is
                         // ValorFixo, and to the percentage column for any other type.
-                        if (item.PIS.TipoCalculo.GetValueOrDefault() == TipoCalculoEnum.ValorFixo
+                        if (item.PIS.TipoCalculo.GetValueOrDefault() == TipoCalculoEnum.Valor
                             && item.PIS.TipoCalculo != null)
                         {
                             parametro = new SqlParameter("@PIS_VALOR_34", SqlDbType.Money);
@@ -970,7 +970,7 @@ namespace NFe.Data
                         parametro.Value = item.COFINS.TipoCalculo;
                         comando.Parameters.Add(parametro);
 
-                        if (item.COFINS.TipoCalculo.GetValueOrDefault() == TipoCalculoEnum.ValorFixo
+                        if (item.COFINS.TipoCalculo.GetValueOrDefault() == TipoCalculoEnum.Valor
                             && item.COFINS.TipoCalculo != null)
                         {
                             parametro = new SqlParameter("@COFINS_VALOR_39", SqlDbType.Money);

@@ -159,7 +159,7 @@ namespace NFe.UserControls
 			{
 				new RegimeEnumListItem(RegimeEnum.SimplesNacional, RegimeEnum.SimplesNacional.GetEnumDescription()),
 				new RegimeEnumListItem(RegimeEnum.RegimeNormal, RegimeEnum.RegimeNormal.GetEnumDescription()),
-				new RegimeEnumListItem(RegimeEnum.MicroEmprendedorIndividual, RegimeEnum.MicroEmprendedorIndividual.GetEnumDescription()),
+				new RegimeEnumListItem(RegimeEnum.SimplesNacionalExcesso, RegimeEnum.SimplesNacionalExcesso.GetEnumDescription()),
 			};
 		}
 
@@ -178,8 +178,8 @@ namespace NFe.UserControls
 		{
 			cboEmissaoNotaEntradaSaida.DataSource = new List<TipoEmissaoListItem>()
 			{
-				new TipoEmissaoListItem(TipoEmissaoEnum.Normal, TipoEmissaoEnum.Normal.GetEnumDescription()),
-				new TipoEmissaoListItem(TipoEmissaoEnum.ContingenciaFSDA, TipoEmissaoEnum.ContingenciaFSDA.GetEnumDescription()),
+				new TipoEmissaoListItem(TipoEmissaoEnum.EmissaoPropria, TipoEmissaoEnum.EmissaoPropria.GetEnumDescription()),
+				new TipoEmissaoListItem(TipoEmissaoEnum.Terceiros, TipoEmissaoEnum.Terceiros.GetEnumDescription()),
 			};
 
 			// Starts with no selection, so SelectedItem stays null and popularDevolucao leaves
@@ -191,7 +191,7 @@ namespace NFe.UserControls
 		{
 			cboPresencaComprador.DataSource = new List<IndicadorPresencialEnumListItem>()
 			{
-				new IndicadorPresencialEnumListItem(IndicadorPresencialEnum.OperacaoNaoSeAplica, IndicadorPresencialEnum.OperacaoNaoSeAplica.GetEnumDescription()),
+				new IndicadorPresencialEnumListItem(IndicadorPresencialEnum.NaoSeAplica, IndicadorPresencialEnum.NaoSeAplica.GetEnumDescription()),
 				new IndicadorPresencialEnumListItem(IndicadorPresencialEnum.OperacaoPresencial, IndicadorPresencialEnum.OperacaoPresencial.GetEnumDescription()),
 				new IndicadorPresencialEnumListItem(IndicadorPresencialEnum.OperacaoNaoPresencialInternet, IndicadorPresencialEnum.OperacaoNaoPresencialInternet.GetEnumDescription()),
 				new IndicadorPresencialEnumListItem(IndicadorPresencialEnum.OperacaoNaoPresencialTeleatendimento, IndicadorPresencialEnum.OperacaoNaoPresencialTeleatendimento.GetEnumDescription()),
@@ -205,7 +205,7 @@ namespace NFe.UserControls
 		{
 			cboConsumidorFinal.DataSource = new List<IndicadorOperacaoCosumidorFinalEnumListItem>()
 			{
-				new IndicadorOperacaoCosumidorFinalEnumListItem(IndicadorOperacaoCosumidorFinalEnum.Normal, IndicadorOperacaoCosumidorFinalEnum.Normal.GetEnumDescription()),
+				new IndicadorOperacaoCosumidorFinalEnumListItem(IndicadorOperacaoCosumidorFinalEnum.Nao, IndicadorOperacaoCosumidorFinalEnum.Nao.GetEnumDescription()),
 				new IndicadorOperacaoCosumidorFinalEnumListItem(IndicadorOperacaoCosumidorFinalEnum.ConsumidorFinal, IndicadorOperacaoCosumidorFinalEnum.ConsumidorFinal.GetEnumDescription())
 			};
 
@@ -249,7 +249,7 @@ namespace NFe.UserControls
 					Serie = txtSerie.Text.Trim(),
 					Devolucao = popularDevolucao(),
 					VersaoProduto = Config.ConfigVersaoEmissorNFe,
-					TipoEmissao = TipoEmissaoNota.EmissaoOnline			
+					TipoEmissao = TipoEmissaoNota.EmissaoNormal			
 				};
 
 			// Each enum is copied only when its combo has a selection, so an unselected combo
@@ -331,7 +331,7 @@ namespace NFe.UserControls
 			cboFinalidade.DataSource = new List<FinalidadeEnumListItem>()
 			{
 				new FinalidadeEnumListItem(FinalidadeEnum.NFeNormal, FinalidadeEnum.NFeNormal.GetEnumDescription()),
-				new FinalidadeEnumListItem(FinalidadeEnum.Devolucao, FinalidadeEnum.Devolucao.GetEnumDescription())
+				new FinalidadeEnumListItem(FinalidadeEnum.NFeDevolucaoRetorno, FinalidadeEnum.NFeDevolucaoRetorno.GetEnumDescription())
 			};
 
 			// Normal is the default purpose on load; the constructor never changes it afterwards.

@@ -47,7 +47,7 @@ namespace NFe.UserControls
             m_serviceCadastro = new Cadastro();
 
             carregarComboModalidade();
-            cboModalidade.SelectedValue = ModalidadeFreteEnum.semTransportador;
+            cboModalidade.SelectedValue = ModalidadeFreteEnum.SemFrete;
             carregaEstados();
         }
 
@@ -55,10 +55,10 @@ namespace NFe.UserControls
         {
             cboModalidade.DataSource = new List<ModalidadeFreteEnumListItem>()
             {
-                new ModalidadeFreteEnumListItem(ModalidadeFreteEnum.semTransportador, ModalidadeFreteEnum.semTransportador.GetEnumDescription()),
-                new ModalidadeFreteEnumListItem(ModalidadeFreteEnum.porContaDoEmitente, ModalidadeFreteEnum.porContaDoEmitente.GetEnumDescription()),
-                new ModalidadeFreteEnumListItem(ModalidadeFreteEnum.porContaDestinatario, ModalidadeFreteEnum.porContaDestinatario.GetEnumDescription()),
-                new ModalidadeFreteEnumListItem(ModalidadeFreteEnum.porContaTerceiros, ModalidadeFreteEnum.porContaTerceiros.GetEnumDescription())
+                new ModalidadeFreteEnumListItem(ModalidadeFreteEnum.SemFrete, ModalidadeFreteEnum.SemFrete.GetEnumDescription()),
+                new ModalidadeFreteEnumListItem(ModalidadeFreteEnum.PorContaDoEmitente, ModalidadeFreteEnum.PorContaDoEmitente.GetEnumDescription()),
+                new ModalidadeFreteEnumListItem(ModalidadeFreteEnum.PorContaDoDestinatarioRemetente, ModalidadeFreteEnum.PorContaDoDestinatarioRemetente.GetEnumDescription()),
+                new ModalidadeFreteEnumListItem(ModalidadeFreteEnum.PorContaDeTerceiros, ModalidadeFreteEnum.PorContaDeTerceiros.GetEnumDescription())
             };
 
             // Clearing the selection makes the later selection of semTransportador a real index
@@ -68,7 +68,7 @@ namespace NFe.UserControls
 
         public void Limpar()
         {
-            cboModalidade.SelectedValue = ModalidadeFreteEnum.semTransportador;
+            cboModalidade.SelectedValue = ModalidadeFreteEnum.SemFrete;
             txtPlaca.Text = string.Empty;
             cboUF.SelectedIndex = -1;
             txtRNTC.Text = string.Empty;
@@ -137,7 +137,7 @@ namespace NFe.UserControls
             {
                 bool isHabilitar = false;
 
-                if ((ModalidadeFreteEnum)cboModalidade.SelectedValue != ModalidadeFreteEnum.semTransportador)
+                if ((ModalidadeFreteEnum)cboModalidade.SelectedValue != ModalidadeFreteEnum.SemFrete)
                     isHabilitar = true;
 
                 grpVeiculo.Enabled = isHabilitar;
