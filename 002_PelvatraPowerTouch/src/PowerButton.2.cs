@@ -128,7 +128,7 @@ namespace Pelvatra.PowerTouch
 		System.ComponentModel.Description("Returns/sets a sound (wav format) to be played upon clicking the PowerButton object."),
 		DefaultValue(typeof(Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound), "1")
 		]
-		public Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound ClickSound => m_nClickSound;
+		public Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound ClickSound { get => m_nClickSound; set => m_nClickSound = value; }
 
 		/// <summary>
 		/// ClickSoundFile
@@ -257,7 +257,7 @@ namespace Pelvatra.PowerTouch
 		System.ComponentModel.Description("Returns / sets the color scheme that is associated with the 'XPStyle' Appearance."),
 		System.ComponentModel.RefreshProperties(System.ComponentModel.RefreshProperties.Repaint)
 		]
-		public Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme XPColorScheme => m_nXPColorScheme;
+		public Pelvatra.PowerTouch.PowerButtonEnum.asdXPColorScheme XPColorScheme { get => m_nXPColorScheme; set { m_nXPColorScheme = value; m_nCurrentXPColorScheme = GetXPColorScheme(); DrawTheButton(); } }
 
 		/// <summary>
 		/// ToggleButton
@@ -477,7 +477,7 @@ namespace Pelvatra.PowerTouch
 		System.ComponentModel.Description("Returns/sets the PowerButton object border style."),
 		DefaultValue(typeof(Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle), "1")
 		]
-		public Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle BorderStyle => m_nBorderStyle;
+		public Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle BorderStyle { get => m_nBorderStyle; set { m_nBorderStyle = value; DrawTheButton(); } }
 
 		/// <summary>
 		/// DisabledFont
@@ -610,7 +610,7 @@ namespace Pelvatra.PowerTouch
 		System.ComponentModel.Description("Returns/sets the PowerButton object border style when the mouse moves over the PowerButton object."),
 		DefaultValue(typeof(Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle), "1")
 		]
-		public Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle MouseInBorderStyle => m_nMouseInBorderStyle;
+		public Pelvatra.PowerTouch.PowerButtonEnum.asdBorderStyle MouseInBorderStyle { get => m_nMouseInBorderStyle; set { m_nMouseInBorderStyle = value; DrawTheButton(); } }
 
 		/// <summary>
 		/// TranslucentStyle
@@ -652,7 +652,7 @@ namespace Pelvatra.PowerTouch
 		System.ComponentModel.Description("Returns/sets the drawing style for the embedded image in the PowerButton object."),
 		DefaultValue(typeof(Pelvatra.PowerTouch.PowerButtonEnum.asdImageStyle), "0")
 		]
-		public Pelvatra.PowerTouch.PowerButtonEnum.asdImageStyle ImageStyle => m_nImageStyle;
+		public Pelvatra.PowerTouch.PowerButtonEnum.asdImageStyle ImageStyle { get => m_nImageStyle; set { m_nImageStyle = value; DrawTheButton(); } }
 
 		/// <summary>
 		/// DisabledImageTransparentColor
@@ -726,7 +726,7 @@ namespace Pelvatra.PowerTouch
 		System.ComponentModel.Description("Returns/sets a sound (wav format) to be played when the mouse moves over the PowerButton object."),
 		DefaultValue(typeof(Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound), "2")
 		]
-		public Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound MouseInSound => m_nMouseInSound;
+		public Pelvatra.PowerTouch.PowerButtonEnum.asdClickSound MouseInSound { get => m_nMouseInSound; set => m_nMouseInSound = value; }
 
 		/// <summary>
 		/// MouseInSoundFile

@@ -105,7 +105,7 @@ namespace Pelvatra.PowerTouch
 		[DefaultValue(PowerButtonEnum.asdBorderStyle.asdBorderStyleFlat)]
         [Category("Border")]
         [Description("Returns/sets the PowerButton object border style when the PowerButton object is pressed down or toggled when  the ToggleButton property is set to 'True'.")]
-		public PowerButtonEnum.asdBorderStyle DownBorderStyle { get { return this.m_nDownBorderStyle; } }
+		public PowerButtonEnum.asdBorderStyle DownBorderStyle { get { return this.m_nDownBorderStyle; } set { this.m_nDownBorderStyle = value; DrawTheButton(); } }
 
         /// <summary>
         /// This property returns/sets the font for the text of the PowerButton object.
@@ -443,7 +443,7 @@ namespace Pelvatra.PowerTouch
 		[DefaultValue(PowerButtonEnum.asdGradientStyleVariant.asdGradientStyleVariant1)]
         [Category("Gradient")]
         [Description("Returns/sets the gradient style variant when the PowerButton object is pressed down object.")]
-		public PowerButtonEnum.asdGradientStyleVariant DownGradientStyleVariant { get { return this.m_nDownGradientStyleVariant; } }
+		public PowerButtonEnum.asdGradientStyleVariant DownGradientStyleVariant { get { return this.m_nDownGradientStyleVariant; } set { this.m_nDownGradientStyleVariant = value; DrawTheButton(); } }
         
         /// <summary>
         /// This property returns/sets the drawing style used for the PowerButton object embedded MouseInImage.
@@ -475,7 +475,7 @@ namespace Pelvatra.PowerTouch
 		[DefaultValue(PowerButtonEnum.asdImageEffect.asdImageEffectNone)]
         [Category("Image")]
         [Description("Returns/sets the effect applied on the PowerButton object embedded image when the PowerButton object is pressed down or toggled when the ToggleButton property is set to 'True'.")]
-		public PowerButtonEnum.asdImageEffect ImageEffectWhenMouseDown { get { return this.m_nImageEffectWhenMouseDown; } }
+		public PowerButtonEnum.asdImageEffect ImageEffectWhenMouseDown { get { return this.m_nImageEffectWhenMouseDown; } set { this.m_nImageEffectWhenMouseDown = value; } }
 
         /// <summary>
         /// This property returns/sets the effect applied on the PowerButton embedded image when the mouse moves over the PowerButton.
@@ -483,7 +483,7 @@ namespace Pelvatra.PowerTouch
 		[DefaultValue(PowerButtonEnum.asdImageEffect.asdImageEffectNone)]
         [Category("Image")]
         [Description("Returns/sets the effect applied on the PowerButton object embedded image when the mouse moves over the PowerButton object.")]
-		public PowerButtonEnum.asdImageEffect ImageEffectWhenMouseOver { get { return this.m_nImageEffectWhenMouseOver; } }
+		public PowerButtonEnum.asdImageEffect ImageEffectWhenMouseOver { get { return this.m_nImageEffectWhenMouseOver; } set { this.m_nImageEffectWhenMouseOver = value; } }
 
         /// <summary>
         /// This property returns/sets the corner style of PowerButton corners as one string value in one row
@@ -500,6 +500,11 @@ namespace Pelvatra.PowerTouch
                 // value per corner separated by semicolons.
                 return new string(*(char**)this.m_strCornerStyle);
             }
+            set
+            {
+                SetCString(this.m_strCornerStyle, value);
+                DrawTheButton();
+            }
         }
 
         /// <summary>
@@ -515,6 +520,11 @@ namespace Pelvatra.PowerTouch
                 // null-terminated UTF-16 buffer. The default "1;1;1;1" gives one rounding level
                 // per corner, separated by semicolons.
                 return new string(*(char**)this.m_strCornerRoundingLevel);
+            }
+            set
+            {
+                SetCString(this.m_strCornerRoundingLevel, value);
+                DrawTheButton();
             }
         }
 

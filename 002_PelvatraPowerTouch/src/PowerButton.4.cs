@@ -18,6 +18,24 @@ namespace Pelvatra.PowerTouch
 			{
 				return m_nAppearanceStyle;
 			}
+			set
+			{
+				// The Office 2003 look overwrites the gradient and border settings; leaving it
+				// brings the ones before it back.
+				if (value == PowerButtonEnum.asdAppearanceStyle.Office2003Style && m_nAppearanceStyle != value)
+				{
+					SaveOldValuesBeforeOffice2003Look();
+					m_nAppearanceStyle = value;
+					SetOffice2003LookDefaults();
+				}
+				else if (value != PowerButtonEnum.asdAppearanceStyle.Office2003Style && m_nAppearanceStyle == PowerButtonEnum.asdAppearanceStyle.Office2003Style)
+				{
+					m_nAppearanceStyle = value;
+					LoadOldValuesBeforeOffice2003Look();
+					DrawTheButton();
+				}
+				m_nAppearanceStyle = value;
+			}
 		}
 
 
@@ -47,6 +65,11 @@ namespace Pelvatra.PowerTouch
 			get
 			{
 				return m_nMenuButtonStyle;
+			}
+			set
+			{
+				m_nMenuButtonStyle = value;
+				DrawTheButton();
 			}
 		}
 
@@ -177,6 +200,10 @@ namespace Pelvatra.PowerTouch
 		[Category("Menu"), Description("Returns/sets the font for the PowerButton object Menu items.")]
 		public System.Drawing.Font MenuFont
 		{
+			get
+			{
+				return m_fntMenuFont;
+			}
 			set
 			{
 				// The previous font is disposed before the new one is stored. A font shared with
@@ -341,6 +368,11 @@ namespace Pelvatra.PowerTouch
 			{
 				return m_nTextAlign;
 			}
+			set
+			{
+				m_nTextAlign = value;
+				DrawTheButton();
+			}
 		}
 
 
@@ -350,6 +382,11 @@ namespace Pelvatra.PowerTouch
 			get
 			{
 				return m_nImageAlign;
+			}
+			set
+			{
+				m_nImageAlign = value;
+				DrawTheButton();
 			}
 		}
 
@@ -361,6 +398,11 @@ namespace Pelvatra.PowerTouch
 			{
 				return m_nMouseInImageAlign;
 			}
+			set
+			{
+				m_nMouseInImageAlign = value;
+				DrawTheButton();
+			}
 		}
 
 
@@ -370,6 +412,11 @@ namespace Pelvatra.PowerTouch
 			get
 			{
 				return m_nDownImageAlign;
+			}
+			set
+			{
+				m_nDownImageAlign = value;
+				DrawTheButton();
 			}
 		}
 
@@ -381,6 +428,11 @@ namespace Pelvatra.PowerTouch
 			{
 				return m_nDisabledImageAlign;
 			}
+			set
+			{
+				m_nDisabledImageAlign = value;
+				DrawTheButton();
+			}
 		}
 
 
@@ -390,6 +442,11 @@ namespace Pelvatra.PowerTouch
 			get
 			{
 				return m_nFlatStyle;
+			}
+			set
+			{
+				m_nFlatStyle = value;
+				DrawTheButton();
 			}
 		}
 

@@ -217,7 +217,7 @@ namespace Pelvatra.PowerTouch
 
             for (short sCount = 0; sCount < 4; sCount++)
             {
-                nCornerStyle = ParseIndexData(*(int*)m_strCornerStyle, sCount);
+                nCornerStyle = ParseIndexData(m_strCornerStyle, sCount);
                 if (0 != nCornerStyle)
                 {
                     return true;
@@ -236,10 +236,10 @@ namespace Pelvatra.PowerTouch
 
             for (short sCount = 0; sCount < 4; sCount++)
             {
-                nCornerStyle = ParseIndexData(*(int*)m_strCornerStyle, sCount);
+                nCornerStyle = ParseIndexData(m_strCornerStyle, sCount);
                 if (0 != nCornerStyle)
                 {
-                    nLevel = ParseIndexData(*(int*)m_strCornerRoundingLevel, sCount);
+                    nLevel = ParseIndexData(m_strCornerRoundingLevel, sCount);
                     if (0 != nLevel)
                     {
                         return true;
@@ -254,7 +254,7 @@ namespace Pelvatra.PowerTouch
         /// </summary>
         private unsafe bool GetCornerRoundingLevel(short sCornerIndex)
         {
-            int nLevel = ParseIndexData(*(int*)m_strCornerRoundingLevel, sCornerIndex);
+            int nLevel = ParseIndexData(m_strCornerRoundingLevel, sCornerIndex);
             return (0 != nLevel);
         }
 

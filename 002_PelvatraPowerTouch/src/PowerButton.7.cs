@@ -31,10 +31,13 @@ namespace Pelvatra.PowerTouch
 	
 	namespace PowerButtonEnum
 	{
+		// Beside the first members, the names the button's code and the forms use, each equal to
+		// the member it names (DropdownList, BushDownMenu and RightClick are the split button).
 		public enum asdAppearanceStyle
 		{
 			Office2003Style = 1,
 			DefaultStyle = 0,
+			asdDefault = DefaultStyle,
 		}
 		
 		public enum asdBorderStyle
@@ -44,6 +47,8 @@ namespace Pelvatra.PowerTouch
 			Dots = 2,
 			Dashes = 3,
 			DoubleLine = 4,
+			asdBorderStyleFlat = Solid,
+			asdSingle = Solid,
 		}
 		
 		public enum asdClickSound
@@ -51,7 +56,8 @@ namespace Pelvatra.PowerTouch
 			NoSound = 0,
 			Sound1 = 1,
 			Sound2 = 2,
-			Custom = 99
+			Custom = 99,
+			asdDefaultSound = Sound1
 		}
 
 		public enum asdFlatStyle
@@ -62,6 +68,8 @@ namespace Pelvatra.PowerTouch
 			System = 3,
 			XPStyle = 4,
       XPPopup = 5,
+			Gradient = XPStyle,
+			asdDefault = XPStyle,
 		}
 		
 		public enum asdGradientFillStyle
@@ -72,7 +80,8 @@ namespace Pelvatra.PowerTouch
 			GradientStyleDiagonalUp = 3,
       GradientStyleCorner = 4,
       GradientStyleXPStyle1 = 5,
-      GradientStyleXPStyle2 = 6
+      GradientStyleXPStyle2 = 6,
+			asdGradientVertical = GradientStyleVertical
 		}
 		
 		public enum asdGradientStyleVariant
@@ -81,6 +90,8 @@ namespace Pelvatra.PowerTouch
 			GradientStyleVariant2 = 1,
 			GradientStyleVariant3 = 2,
 			GradientStyleVariant4 = 3,
+			asdGradientStyleVariant1 = GradientStyleVariant1,
+			asdVariant2 = GradientStyleVariant2,
 		}
 		
 		public enum asdImageEffect
@@ -89,25 +100,34 @@ namespace Pelvatra.PowerTouch
 			Popup = 1,
 			Lighter = 2,
 			Darker = 3,
+			asdSimilarToWindows = 4,
+			asdImageEffectNone = NoEffect,
+			asdAdjustedPosition = Popup,
 		}
 		
 		public enum asdTranslucentStyle
 		{
 			NoTranslucent = 0,
 			All = 1,
-			Background = 2
+			Background = 2,
+			asdTranslucentNone = NoTranslucent
 		}
 		
 		public enum asdImageStyle
 		{
 			Normal = 0,
-			Stretched = 1
+			Stretched = 1,
+			asdImageStyle3D = 2
 		}
 		
 		public enum asdMenuButtonStyle
 		{
 			PushButtonAndDropdownMenu = 0,
-			DropdownMenu = 1
+			DropdownMenu = 1,
+			asdStyle3 = 2,
+			DropdownList = PushButtonAndDropdownMenu,
+			BushDownMenu = PushButtonAndDropdownMenu,
+			RightClick = PushButtonAndDropdownMenu
 		}
 		
 		public enum asdXPColorScheme
@@ -115,7 +135,8 @@ namespace Pelvatra.PowerTouch
 			Blue = 0,
 			OliveGreen = 1,
 			Silver = 2,
-			AutoDetect = 3
+			AutoDetect = 3,
+			asdDefault = AutoDetect
 		}
 		
 		public enum asdMenuAlignment

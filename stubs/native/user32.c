@@ -23,3 +23,13 @@ int BlockInput(int block)
 {
     return 1;
 }
+
+/* WindowFromPoint, declared by the PowerTouch button (002): the windows on this machine are Mono's
+   X windows, none of them a Win32 window, so no such window lies under any point (NULL). */
+typedef struct { int x, y; } POINT;
+
+int WindowFromPoint(POINT pt)
+{
+    (void)pt;
+    return 0;
+}
