@@ -2,7 +2,6 @@ using System;
 using System.Text;
 using System.Windows.Forms;
 using System.Data;
-using Fiscal.Properties;
 using System.IO;
 using Util;
 

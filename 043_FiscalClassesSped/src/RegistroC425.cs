@@ -1,7 +1,7 @@
 using System;
 using System.Windows.Forms;
 using UteisExtensions;
-using MisterChefNet.Classes;
+using ClassesMisterChefNet;
 
 namespace Fiscal.ClassesSped {
     /// <summary>

@@ -358,7 +358,7 @@ namespace UteisExtensions
         /// FormataCasasDecimais; a mandatory integer is zero-padded to tamanho, e.g. "42" with
         /// tamanho 5 gives "00042". A non-mandatory number is passed through as it is.
         /// </summary>
-        public static string SetPadraoSped(this string value, TipoDadoEFD tipoDado, int tamanho, int casasDecimais, bool campoObrigatorio)
+        public static string SetPadraoSped(this string value, TipoDadoEFD tipoDado = TipoDadoEFD.Caracter, int tamanho = 0, int casasDecimais = 0, bool campoObrigatorio = false)
         {
             String valorFinal = "";
 

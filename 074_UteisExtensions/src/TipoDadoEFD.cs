@@ -8,6 +8,8 @@ namespace UteisExtensions
         Caracter,
         Numerico,
         Booleano,
-        Data
+        Data,
+        // the names the SPED record classes (043) give the same kinds
+        Texto = Caracter, STRING_OBRIG = Caracter, NUMERICO = Numerico
     }
 }

@@ -4,7 +4,7 @@ using System.Text;
 using System.IO;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;
-using ClassesSelleRioNet;
+using ClassesMisterChefNet;
 namespace Fiscal
 {
     /// <summary>
