@@ -3322,7 +3322,12 @@ CREATE TABLE [ImpressorasCodigos] (
 [Normal] varchar(100) NULL,
 [Corte Total] decimal(18,4) NULL,
 [Corte Parcial] varchar(100) NULL,
-[Logotipo] int NULL
+[Logotipo] int NULL,
+[Centralizado] varchar(100) NULL,
+[CentralizadoFim] varchar(100) NULL,
+[Negrito] varchar(100) NULL,
+[NegritoFim] varchar(100) NULL,
+[ExpandidoFim] varchar(100) NULL
 )
 GO
 CREATE TABLE [Imprime Monitor] (
@@ -7844,6 +7849,11 @@ CREATE PROCEDURE [CONFIG_EMAIL_GRAVAR]
 AS
 DELETE FROM [CONFIG_EMAIL]
 INSERT INTO [CONFIG_EMAIL] ([SERVIDOR], [REMETENTE], [USUARIO], [SENHA], [PORTA], [SSL], [OPERADOR], [EnviarCopiaEmailParaCentral], [EmailDestinatarioTestes]) VALUES (@SERVIDOR, @REMETENTE, @USUARIO, @SENHA, @PORTA, @SSL, @OPERADOR, @EnviarCopiaEmailParaCentral, @EmailDestinatarioTestes)
+GO
+CREATE PROCEDURE [ImpressoraCaracteres]
+@Modelo varchar(100) = NULL
+AS
+SELECT * FROM [ImpressorasCodigos] WHERE [Modelo Impressora] = @Modelo
 GO
 CREATE PROCEDURE [Configuracoes_Fiscais_Seleciona]
 AS
@@ -13622,7 +13632,7 @@ INSERT INTO [Configurações Usuarios] ([Caixa]) VALUES (0)
 GO
 INSERT INTO [Configurações Vendas] ([Regime Especial]) VALUES (0)
 GO
-INSERT INTO [ConfiguracoesSat] ([ExibeLogomarca]) VALUES (0)
+INSERT INTO [ConfiguracoesSat] ([ExibeLogomarca], [CodigoAtivacao]) VALUES (0, NULL)
 GO
 INSERT INTO [G-ECF Configurações] ([Porta ECF]) VALUES (0)
 GO
