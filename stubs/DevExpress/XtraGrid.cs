@@ -1036,7 +1036,13 @@ namespace DevExpress.XtraGrid.Views.Grid
         public int GroupRowHeight { get; set; }
         public int RowHeight { get; set; }
         public int BestFitMaxRowCount { get; set; } = -1;
-        public int GroupCount => Columns.Count(c => c.GroupIndex >= 0);
+        // The designers set it before SortInfo: the first columns sorted on become the groups.
+        int gruposPedidos;
+        public int GroupCount
+        {
+            get => Columns.Count(c => c.GroupIndex >= 0);
+            set { gruposPedidos = value; var bind = SortInfo.Changed; SortInfo.Changed = () => { for (int i = 0; i < Math.Min(gruposPedidos, SortInfo.Count); i++) SortInfo[i].Column.GroupIndex = i; bind?.Invoke(); }; SortInfo.Changed(); }
+        }
         public bool IsGroupRow(int rowHandle) => rowHandle < 0 && rowHandle != GridControl.InvalidRowHandle && rowHandle != GridControl.NewItemRowHandle;
         public bool IsDataRow(int rowHandle) => IsValidRowHandle(rowHandle);
         public int GetRowLevel(int rowHandle) => IsGroupRow(rowHandle) ? -rowHandle - 1 : GroupCount;
