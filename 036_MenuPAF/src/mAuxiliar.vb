@@ -15,6 +15,10 @@ Public Module mAuxiliar
 
     Public blnEmetiuZ As Boolean
 
+    ' the product the product list (069's FRM_Lista_Produtos) hands back
+    Public ArmazenaCodigoCardapio As String
+    Public ArmazenaProdutoCardapio As String
+
     Public Function PermiteItensMenu() As Boolean
         Dim blnPermite As Boolean
         Dim blnPermiteItem As Boolean

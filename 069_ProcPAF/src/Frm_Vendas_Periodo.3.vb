@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System.IO.File
 Imports ProcPAF.FuncoesAuxiliares
 Imports ProcPAF.VariaveisGlobais
 Imports ProcPAF.Util.Conexoes

@@ -2,7 +2,7 @@ Imports ProcPAF.Propriedades
 
 Public Module FuncoesAuxiliares
 
-    Friend ComSEG As New ClassesSelleRioNet.ClasseSegurancaInterna
+    Friend cSeg As New ClassesSelleRioNet.ClasseSegurancaInterna
     Public Nullo As String = ""
 
     Public LojaTexto As String = ""
@@ -760,7 +760,7 @@ Public Module FuncoesAuxiliares
         End Try
     End Function
 
-    Public Function RetornaConsulta(ByRef dsC As Data.DataSet, ByVal StringConexao As String, ByVal QueryCmd As String, ByVal TemWEB As Boolean) As Boolean
+    Public Function RetornaConsulta(ByRef dsC As Data.DataSet, ByVal StringConexao As String, ByVal QueryCmd As String, Optional ByVal TemWEB As Boolean = False) As Boolean
 
         RetornaConsulta = False
 
@@ -914,5 +914,45 @@ Public Module FuncoesAuxiliares
     End Function
 
 #End Region
+
+    ' The PAF file formatting of the core library, under the names the forms call it by
+    Public Function StringFormatoPAF(ByVal Registro As String, ByVal Campo As String, ByVal Texto As String, ByVal Tamanho As String) As String
+        Return ComCLS.StringFormatoPAF(Registro, Campo, Texto, Tamanho)
+    End Function
+
+    Public Function NumeroFormatoPAF(ByVal Registro As String, ByVal Campo As String, ByVal Texto As String, ByVal Tamanho As String, ByVal Virgula As Boolean, Optional ByVal Decimais As Integer = 2) As String
+        Return ComCLS.NumeroFormatoPAF(Registro, Campo, Texto, Tamanho, Virgula, Decimais)
+    End Function
+
+    Public Function QuantidadeFormatoPAF(ByVal Registro As String, ByVal Campo As String, ByVal Texto As String, ByVal Tamanho As String, ByVal Virgula As Boolean) As String
+        Return ComCLS.QuantidadeFormatoPAF(Registro, Campo, Texto, Tamanho, Virgula)
+    End Function
+
+    Public Function TextoLimpoPAF(ByVal Texto As String, ByVal IE As Boolean) As String
+        Return ComCLS.TextoLimpoPAF(Texto, IE)
+    End Function
+
+    Public Function PeriodoFormatoPAF(ByVal Registro As String, ByVal Campo As String, ByVal Texto As String, ByVal ComVazio As Boolean) As String
+        Return ComCLS.PeriodoFormatoPAF(Registro, Campo, Texto, ComVazio)
+    End Function
+
+    Public Function WriteFileIO(ByVal file As String, ByVal texto As String, Optional ByVal comQuebra As Boolean = True) As Boolean
+        Return ComCLS.WriteFileIO(file, texto, comQuebra)
+    End Function
+
+    ''' <summary>
+    ''' The files of the application whose MD5 the PAF lists: the program and the libraries of its
+    ''' folder, one row each with the name (column 0) and the full path (column 1).
+    ''' </summary>
+    Public Function ListaArqsPAF() As String(,)
+        Dim pasta As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim arqs As String() = {Config.paf_aplicativo}.Concat(IO.Directory.GetFiles(pasta, "*.dll").Select(Function(a) IO.Path.GetFileName(a))).Distinct().ToArray()
+        Dim lista(arqs.Length - 1, 1) As String
+        For i As Integer = 0 To arqs.Length - 1
+            lista(i, 0) = arqs(i)
+            lista(i, 1) = IO.Path.Combine(pasta, arqs(i))
+        Next
+        Return lista
+    End Function
 
 End Module

@@ -198,7 +198,7 @@ Public Class claProcessosPAF
                 LinhasE2 += cComCLS.StringFormatoPAF("E1", "Tipo de ECF", "ECF-IF", 7)
                 LinhasE2 += cComCLS.StringFormatoPAF("E1", "Marca do ECF", Marca, 20)
                 LinhasE2 += cComCLS.StringFormatoPAF("E1", "Modelo do ECF", Modelo, 20)
-                LinhasE2 += cComCLS.PeriodoFormatoPAF("E1", "Data do estoque", C_Date(dtDataHoraConfig, False), True)
+                LinhasE2 += cComCLS.PeriodoFormatoPAF("E1", "Data do estoque", Conversoes.Converters.C_Date(dtDataHoraConfig, False), True)
                 LinhasE2 += cComCLS.TempoFormatoPAF("E1", "Hora do estoque", CHora2(dtDataHoraConfig), True)
                 LinhasE2 += vbCrLf
                 For ii = 0 To (ds.Tables(0).Rows.Count - 1)
@@ -1065,7 +1065,7 @@ Public Class claProcessosPAF
             For ii = 0 To (ListaArqsPAF().Length / ListaArqsPAF().Rank - 1)
                 ' Entries whose path does not exist are left out of the printed list without
                 ' notice.
-                If File.Exists(ListaArqsPAF()(ii, 1)) Then
+                If IO.File.Exists(ListaArqsPAF()(ii, 1)) Then
                     strTexto = strTexto & Space(1) & ListaArqsPAF()(ii, 0) & vbCrLf
                     md5ArqTexto = c1.GetMD5HashFile(ListaArqsPAF()(ii, 1))
                     strTexto = strTexto & Space(1) & md5ArqTexto & vbCrLf
@@ -1206,7 +1206,7 @@ Public Class claProcessosPAF
                     NaoPrecisaGerar = ListaArqsPAF()(ii, 1)
                     ' Files missing on disk get no N3 record and are not counted. This keeps the
                     ' N9 total equal to the number of N3 lines written.
-                    If File.Exists(NaoPrecisaGerar) Then
+                    If IO.File.Exists(NaoPrecisaGerar) Then
                         MD5old = MD5.GetMD5HashFile(NaoPrecisaGerar)
                         Campos(0) = "N3"
                         Campos(1) = cComCLS.StringFormatoPAF("N3", "Nome do arquivo", Path.GetFileName(NaoPrecisaGerar).ToUpper, 50)
@@ -1235,11 +1235,11 @@ Public Class claProcessosPAF
                 ArqtoTXT = "c:\ms\sellerionet\PDV\Anexo_III.txt"
                 MD5txt = "c:\ms\sellerionet\PDV\MD5.txt"
                 MD5TXTOld = "c:\ms\sellerionet\PDV\MD5.bkp"
-                If File.Exists("c:\ms\sellerionet\PDV\Anexo_X.txt") Then File.Delete("c:\ms\sellerionet\PDV\Anexo_X.txt")
+                If IO.File.Exists("c:\ms\sellerionet\PDV\Anexo_X.txt") Then IO.File.Delete("c:\ms\sellerionet\PDV\Anexo_X.txt")
                 ' AppendAllLines adds to an existing file, so the old list is deleted first.
                 ' Otherwise each run would leave a second set of N1 to N9 records in it.
-                If File.Exists(ArqtoTXT) Then File.Delete(ArqtoTXT)
-                File.AppendAllLines(ArqtoTXT, Linhas)
+                If IO.File.Exists(ArqtoTXT) Then IO.File.Delete(ArqtoTXT)
+                IO.File.AppendAllLines(ArqtoTXT, Linhas)
                 Dim TextoSegMD5all As String = cSeg.PAFGeraEAD(ArqtoTXT) : If TextoSegMD5all <> "" Then MsgBox(TextoSegMD5all)
                 pathMD5all = ArqtoTXT
                 ' The hash is taken after PAFGeraEAD has run, so it describes the file as that
