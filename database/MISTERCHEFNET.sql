@@ -2631,6 +2631,17 @@ CREATE TABLE [ErroSefazSAT] (
 [Mensagem] varchar(250) NULL
 )
 GO
+CREATE TABLE [Mensagens de Erro] (
+[Data/Hora] datetime NULL,
+[Terminal] varchar(50) NULL,
+[Erro] text NULL,
+[Formulário] varchar(255) NULL,
+[Objeto] varchar(255) NULL,
+[Executável] varchar(255) NULL,
+[Versão] varchar(50) NULL,
+[Usuário] varchar(100) NULL
+)
+GO
 CREATE TABLE [Espera] (
 [Nº Controle] int NULL,
 [Número Pessoas] int NULL,
@@ -7849,6 +7860,18 @@ CREATE PROCEDURE [CONFIG_EMAIL_GRAVAR]
 AS
 DELETE FROM [CONFIG_EMAIL]
 INSERT INTO [CONFIG_EMAIL] ([SERVIDOR], [REMETENTE], [USUARIO], [SENHA], [PORTA], [SSL], [OPERADOR], [EnviarCopiaEmailParaCentral], [EmailDestinatarioTestes]) VALUES (@SERVIDOR, @REMETENTE, @USUARIO, @SENHA, @PORTA, @SSL, @OPERADOR, @EnviarCopiaEmailParaCentral, @EmailDestinatarioTestes)
+GO
+CREATE PROCEDURE [Inserir_Msg_Erro]
+@DataHora datetime = NULL,
+@Terminal varchar(50) = NULL,
+@Erro text = NULL,
+@Formulario varchar(255) = NULL,
+@Objeto varchar(255) = NULL,
+@Executavel varchar(255) = NULL,
+@Versao varchar(50) = NULL,
+@Usuario varchar(100) = NULL
+AS
+INSERT INTO [Mensagens de Erro] ([Data/Hora], [Terminal], [Erro], [Formulário], [Objeto], [Executável], [Versão], [Usuário]) VALUES (@DataHora, @Terminal, @Erro, @Formulario, @Objeto, @Executavel, @Versao, @Usuario)
 GO
 CREATE PROCEDURE [ImpressoraCaracteres]
 @Modelo varchar(100) = NULL
