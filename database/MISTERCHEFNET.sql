@@ -1077,7 +1077,7 @@ CREATE TABLE [Configura Ini] (
 [Arquivo] text NULL,
 [Chave] varchar(255) NULL,
 [Grupo] varchar(100) NULL,
-[Valor] decimal(18,4) NULL DEFAULT 0
+[Valor] varchar(255) NULL
 )
 GO
 CREATE TABLE [ConfiguracaoAmbienteNFCe] (
