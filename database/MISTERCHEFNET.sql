@@ -6108,7 +6108,7 @@ CREATE PROCEDURE [Abertura_Caixa_Inserir]
 @Nº_Caixa int = NULL,
 @NomePC varchar(255) = NULL
 AS
-INSERT INTO [Abertura Caixa] ([Troco], [Nº Caixa]) VALUES (@Troco, @Nº_Caixa)
+INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa], [Nome Caixa]) VALUES (@Abertura, @Troco, @Operador, @Periodo, @Nº_Caixa, @NomePC)
 GO
 CREATE PROCEDURE [Abertura_Caixa_Seleciona_Saldo]
 @CaixaNumero decimal(18,4) = NULL
@@ -9375,7 +9375,7 @@ AS
 SELECT * FROM [Fechamento de Caixa] WHERE (@Nº_Caixa IS NULL OR [Nº Caixa] = @Nº_Caixa)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir]
-@ClassesSelleRioNet varchar(255) = NULL,
+@Caixa varchar(255) = NULL,
 @Abertura datetime = NULL,
 @Operador_Abertura varchar(255) = NULL,
 @SaldoAbertura decimal(18,4) = NULL,
@@ -9393,7 +9393,7 @@ CREATE PROCEDURE [Fechamento_Caixa_Inserir]
 @Importado bit = NULL,
 @Finalizado bit = NULL
 AS
-INSERT INTO [Fechamento de Caixa] ([Operador Abertura], [Troco], [Período], [Operador Fechamento], [Loja], [Importado], [Finalizado]) VALUES (@Operador_Abertura, @Troco, @Período, @Operador_Fechamento, @Loja, @Importado, @Finalizado)
+INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Valor Total], [Loja], [Data Movimento], [Importado], [Finalizado]) VALUES (@Caixa, @Abertura, @Operador_Abertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @vlrTotal, @Loja, @Movimento, @Importado, @Finalizado)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir_Abertura]
 @Fechamento datetime = NULL,
