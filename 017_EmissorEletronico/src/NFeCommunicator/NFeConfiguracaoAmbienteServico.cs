@@ -7,6 +7,13 @@ namespace EmissorEletronico.NFeCommunicator
     /// </summary>
     public class NFeConfiguracaoAmbienteServico
     {
+        public NFeConfiguracaoAmbienteServico(int codigoIBGEUF, AmbienteEnum ambiente, string url)
+        {
+            CodigoIBGEUF = codigoIBGEUF;
+            Ambiente = ambiente;
+            Url = url;
+        }
+
         public int CodigoIBGEUF { get; set; }
         public AmbienteEnum Ambiente { get; set; }
         public string Servico { get; set; }
