@@ -139,10 +139,10 @@ namespace FiscalManager
             }
         }
 
-        /// <summary>FiscalManager.exe [pasta C:\NFCE\NEW] [prefixo http://127.0.0.1:9010/] [pasta das notas da Sefaz]</summary>
+        /// <summary>FiscalManager.exe [pasta C:\NFCE\NEW] [prefixo http://localhost:9010/] [pasta das notas da Sefaz]</summary>
         public static void Main(string[] args)
         {
-            using (new FiscalManager(args.Length > 0 ? args[0] : @"C:\NFCE\NEW", args.Length > 1 ? args[1] : "http://127.0.0.1:9010/",
+            using (new FiscalManager(args.Length > 0 ? args[0] : @"C:\NFCE\NEW", args.Length > 1 ? args[1] : "http://localhost:9010/",
                 new NotasSefaz(args.Length > 2 ? args[2] : "Sefaz")))
             {
                 Thread.Sleep(Timeout.Infinite);
