@@ -29,7 +29,7 @@ Public Class FRM_Seletor_Tela_Vendas
 
     Public frmOwner As Form
 
-    Friend WithEvents menu As New MenuPAF.FcamaraMenuFiscal
+    Friend WithEvents menu As New MenuPAF.TaldaviaMenuFiscal
 
     Friend WithEvents cboMenuPaf As DevExpress.XtraBars.BarSubItem
 

@@ -9,7 +9,6 @@ Imports ClassesMisterChefNet
 Imports RenbeTia
 Imports ClassesMisterChefNet.FuncoesBasicasDados
 Imports FORMS = System.Windows.Forms
-Imports CONTROLES = Controles
 Partial Public Class FRM_Vendas_Balcao
     Inherits DevExpress.XtraEditors.XtraForm
 

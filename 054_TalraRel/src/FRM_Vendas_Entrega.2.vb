@@ -240,7 +240,7 @@ Partial Public Class FRM_Vendas_Entrega
         Me.txtOperador = New DevExpress.XtraEditors.LabelControl()
         Me.lblOperador = New DevExpress.XtraEditors.LabelControl()
         Me.Panel3 = New System.Windows.Forms.Panel()
-        Me.Servico21 = New CalendarioMisterChefNet.ServicoWebRemoto1.Servico2()
+        Me.Servico21 = New ClassesMisterChefNet.ServicoWebRemoto1.Servico2()
         Me.TimerBina = New System.Windows.Forms.Timer(Me.components)
         CType(Me.Timer1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pboxMesaCartaoAberto, System.ComponentModel.ISupportInitialize).BeginInit()

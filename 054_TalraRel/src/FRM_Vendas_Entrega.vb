@@ -42,7 +42,7 @@ Partial Public Class FRM_Vendas_Entrega
     Friend WithEvents txtDesconto As DevExpress.XtraEditors.LabelControl
     Friend WithEvents lblSubtotal As DevExpress.XtraEditors.LabelControl
     Friend WithEvents txtSubtotal As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents Servico21 As CalendarioMisterChefNet.ServicoWebRemoto1.Servico2
+    Friend WithEvents Servico21 As ClassesMisterChefNet.ServicoWebRemoto1.Servico2
     Friend WithEvents Col_DiferencaFracionado As System.Windows.Forms.ColumnHeader
     Friend WithEvents Col_ItemExcluido As System.Windows.Forms.ColumnHeader
     Friend WithEvents Col_SubGrupo As System.Windows.Forms.ColumnHeader

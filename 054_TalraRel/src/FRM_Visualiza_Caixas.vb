@@ -263,7 +263,7 @@ Public Class FRM_Visualiza_Caixas
         Catch ex As Exception
         End Try
     End Sub
-    Friend WithEvents menu1 As New MenuPAF.FcamaraMenuFiscal
+    Friend WithEvents menu1 As New MenuPAF.TaldaviaMenuFiscal
     Friend WithEvents cboMenuPaf As DevExpress.XtraBars.BarSubItem
 
     Private Sub btnMenuImprimeCompleto_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuImprimeCompleto.ItemClick

@@ -1575,7 +1575,7 @@ Partial Public Class FRM_Vendas_Entrega_Pagamento_2
 #End Region
 
 #Region "Menu PAF"
-    Friend WithEvents menu As New MenuPAF.FcamaraMenuFiscal
+    Friend WithEvents menu As New MenuPAF.TaldaviaMenuFiscal
     Friend WithEvents cboMenuPaf As DevExpress.XtraBars.BarSubItem
 
 
