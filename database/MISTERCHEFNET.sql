@@ -1973,7 +1973,7 @@ CREATE TABLE [Contadores] (
 )
 GO
 CREATE TABLE [Contas a Pagar] (
-[N Controle] datetime NULL,
+[N Controle] int IDENTITY(1,1) NOT NULL,
 [GUID] varchar(50) NULL,
 [Loja] int NULL,
 [Histórico1] varchar(255) NULL,
@@ -1991,7 +1991,7 @@ CREATE TABLE [Contas a Pagar] (
 [Marcar] bit NULL DEFAULT 0,
 [Banco] varchar(100) NULL,
 [Credor] varchar(100) NULL,
-[Código Barras] float NULL,
+[Código Barras] varchar(100) NULL,
 [Data Emissão] datetime NULL,
 [N Documento] varchar(100) NULL,
 [Base Calculo ICMS] decimal(18,4) NULL,
@@ -8311,7 +8311,7 @@ CREATE PROCEDURE [Contas_Pagar_Inserir_Registro_01_28]
 @Valor_ICMS decimal(18,4) = NULL,
 @N_Controle_Recebimento int = NULL
 AS
-INSERT INTO [Contas a Pagar] ([GUID], [Operador], [Credor], [Valor], [N Documento], [Investimento], [Loja], [Compra], [Frete], [CNPJ], [IE], [UF], [Modelo NF], [Serie NF], [Subserie NF], [CFOP], [Base Calculo ICMS], [Isenta ou nao-Tributada], [Modalidade Frete], [Valor ICMS], [N Controle Recebimento]) VALUES (@GUID, @Operador, @Credor, @Valor, @N_Documento, @Investimento, @Loja, @Compra, @Frete, @CNPJ, @IE, @UF, @Modelo_NF, @Serie_NF, @Subserie_NF, @CFOP, @Base_Calculo_ICMS, @Isenta_ou_nao_Tributada, @Modalidade_Frete, @Valor_ICMS, @N_Controle_Recebimento)
+INSERT INTO [Contas a Pagar] ([GUID], [Operador], [Data Emissão], [Data Vencimento], [Credor], [Valor], [Banco], [N Documento], [Investimento], [Código Barras], [Plano de Contas], [Plano de Contas2], [Histórico1], [Loja], [Compra], [Nº Pedido], [Frete], [CNPJ], [IE], [UF], [Modelo NF], [Serie NF], [Subserie NF], [CFOP], [Base Calculo ICMS], [Isenta ou nao-Tributada], [Modalidade Frete], [Valor ICMS], [N Controle Recebimento]) VALUES (@GUID, @Operador, @Emissao, @ValidaFimSemana, @Credor, @Valor, @p7, @N_Documento, @Investimento, @CodigoBarra, @PlanoConta1, @PlanoConta2, @Historico, @Loja, @Compra, @NumeroPedido, @Frete, @CNPJ, @IE, @UF, @Modelo_NF, @Serie_NF, @Subserie_NF, @CFOP, @Base_Calculo_ICMS, @Isenta_ou_nao_Tributada, @Modalidade_Frete, @Valor_ICMS, @N_Controle_Recebimento)
 GO
 CREATE PROCEDURE [Contas_Pagar_Pagamento]
 @N_Controle datetime = NULL,
