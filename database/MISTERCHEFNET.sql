@@ -1088,6 +1088,10 @@ CREATE TABLE [ConfiguracaoAmbienteNFCe] (
 )
 GO
 CREATE TABLE [ConfiguracaoAmbienteNFe] (
+[Id] int IDENTITY(1,1) NOT NULL,
+[CodigoIBGEUF] int NULL,
+[Ambiente] int NULL,
+[Url] varchar(250) NULL,
 [Loja] int NULL
 )
 GO
