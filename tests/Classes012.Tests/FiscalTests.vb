@@ -1,0 +1,22 @@
+Imports ClassesMisterChefNet
+Imports Xunit
+
+Public Class FiscalTests
+
+    <Fact>
+    Public Sub J012_22_CamposSintegraENomeCotepe()
+        Ambiente.Prepara()
+        Dim cls As New ClasseFuncoesGerais
+        ' a Sintegra record is built from fixed-width fields: text padded right, amounts with
+        ' implied cents and quantities with three implied decimals, zero-padded left
+        Dim linha As String = "60" & cls.SintegraCampoString("60", "Modelo", "2D", 2) &
+                              cls.SintegraCampoNumero("60", "Valor", "1.234,5", 12) &
+                              cls.SintegraCampoNumero("60", "Inteiro", "15", 6) &
+                              cls.SintegraCampoQtde("60", "Quantidade", "2,5", 8)
+        Assert.Equal("602D000000123450000015" & "00002500", linha)
+        ' the COTEPE file name packs the date one character per part (25 -> P, 12 -> C, 26 -> Q)
+        Assert.Equal("EPSON654321.PCQ", cls.MontaNomeArquivoCotepe("EPSON", "EP0987654321", "EPSON", "25/12/2026"))
+        Assert.Null(cls.MontaNomeArquivoCotepe("BEMATECH", "BE01", "BEMATECH MP4200", "25/12/2026"))
+    End Sub
+
+End Class
