@@ -243,10 +243,12 @@ namespace RenroNex.Extensions
     public static class XmlElementExtensionMethods
     {
         /// <summary>
-        /// The first element below this one with the given tag name, or null.
+        /// This element when it has the given tag name, else the first element below it that has,
+        /// or null (a signature goes into the document's root element, as NF-e's NFe and evento).
         /// </summary>
         public static XmlElement GetChildElementByTagName(this XmlElement element, string tagName)
         {
+            if (element.LocalName == tagName || element.Name == tagName) return element;
             return element.GetElementsByTagName(tagName).OfType<XmlElement>().FirstOrDefault();
         }
     }
