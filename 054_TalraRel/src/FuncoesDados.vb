@@ -42,6 +42,71 @@ Partial Public Module FuncoesDados
 
     Public ComCLS As New ClassesMisterChefNet.ClasseFuncoesGerais
 
+    ' Module fields the screens read and set, declared as the older edition declares them
+    Declare Function SwitchToThisWindow Lib "user32" (ByVal hWnd As Long, ByVal chState As Long) As Long
+    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Long
+    Private Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As Long) As Long
+    Public Declare Function SetActiveWindow Lib "user32" (ByVal hwnd As Integer) As Integer
+    Public ArmazenaEnderecoMapa As String
+    Public ArmazenaProdutoCardapio As String
+    Public ArmazenaTextoMesa As String
+    Public CNPJCPF As String
+    Public Cancela_Cupom_ADM As String
+    Public Cancela_Cupom_COO As String
+    Public Cancela_Cupom_Data As String
+    Public Cancela_Cupom_Hora As String
+    Public Cancela_Cupom_NSU As String
+    Public Cancela_Cupom_Valor As String
+    Public ConcilicaoCaixa As String
+    Public ConcilicaoDtCaixa As String
+    Public ConcilicaoFechamento As String
+    Public ConcilicaoLoja As String
+    Public Config_Pass_Live As String
+    Public Config_Tempo_Live As String
+    Public Config_User_Live As String
+    Public Contador_Restauracao As Double
+    Public Contador_Testes As Double
+    Public CotacaoEncerrada As Boolean
+    Public DataCotacao As String
+    Public DataInventarioSelecionado As String
+    Public Em_Teste As Boolean
+    Public EmailAnexo As String
+    Public EmailAssunto As String
+    Public EmailNomeCompleto As Boolean
+    Public EmailTexto As String
+    Public IdentificaPelaDigital As Long
+    Public ImpressoraEscolhida As String
+    Public Lancar_Produtos As Boolean
+    Public LicencaDataRenovacao As String
+    Public Licenca_Atualizar As Boolean
+    Public Licenca_Banco_FDLE As String
+    Public Licenca_DiretorioSite As String
+    Public Licenca_Endereco_FDLE As String
+    Public Licenca_FTP As String
+    Public Licenca_Franquia As Boolean
+    Public Licenca_GECF As Boolean
+    Public Licenca_Grupo_Multiloja As String
+    Public Licenca_Link_Atualizacao As String
+    Public Licenca_Live As Boolean
+    Public Licenca_Loja As String
+    Public Licenca_MT As Integer
+    Public Licenca_Pocket As Integer
+    Public Licenca_RF As Integer
+    Public Licenca_Revenda As Boolean
+    Public Licenca_Senha_FDLE As String
+    Public Licenca_Senha_FTP As String
+    Public Licenca_Trava As Boolean
+    Public Licenca_Usuario_FDLE As String
+    Public Licenca_Usuario_FTP As String
+    Public Licenca_VersaoLiberada As String
+    Public Licenca_Webservice As String
+    Public ParcelasPreenchidas As Boolean
+    Public ResponsavelCotacao As String
+    Public Tempo_Teste As Date
+    Public TotalCalculadora As String
+    Public UsarCLS As New ClassesMisterChefNet.ClasseFuncoesGerais
+    Public ecf_TerminouChecagem As Boolean
+
     Public ComSEG As New ClassesMisterChefNet.ClasseSegurancaInterna
 
     ''' <summary>
