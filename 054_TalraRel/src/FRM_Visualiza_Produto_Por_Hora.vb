@@ -37,6 +37,35 @@ Partial Public Class FRM_Visualiza_Produto_Por_Hora
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents chkCaixa As Stimulsoft.Controls.StiCheckBox
     Friend WithEvents chkValorQuantidade As Stimulsoft.Controls.StiCheckBox
+    ' the other controls InitializeComponent creates
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl2 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl4 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents ColCaixa As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColCodigo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColGrupo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColProduto As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColSubgrupo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColTotalDia As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents RepositoryItemCalcEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents RepositoryItemImageEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemImageEdit
+    Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents RepositoryItemTextEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents barMenu As DevExpress.XtraBars.Bar
+    Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager
+    Friend WithEvents btnFim As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuImprime As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents dlfMenu As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents imlMenu As System.Windows.Forms.ImageList
+    Friend WithEvents lblAguarde As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblExibir As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblRodape As DevExpress.XtraEditors.LabelControl
 
 #Region " Funções Impressão "
     '=============================================================================
