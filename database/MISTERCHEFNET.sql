@@ -3329,6 +3329,22 @@ CREATE TABLE [IBGE UF] (
 [NOME UF] varchar(2) NULL
 )
 GO
+CREATE TABLE [HistoricoMovimentacaoEstoque] (
+[Contador] int IDENTITY(1,1) NOT NULL,
+[Loja] int NULL,
+[CodigoProduto] float NULL,
+[QuantidadeAnterior] decimal(18,4) NULL,
+[QuantidadeMovimentacao] decimal(18,4) NULL,
+[QuantidadeAtual] decimal(18,4) NULL,
+[TipoOperacao] varchar(50) NULL,
+[DescricaoTipoOperacao] varchar(255) NULL,
+[DataCaixa] datetime NULL,
+[NumeroCaixa] int NULL,
+[EstoqueAuxiliar] bit NULL DEFAULT 0,
+[CodigoEstoqueAuxiliar] int NULL,
+[DataHora] datetime NULL DEFAULT getdate()
+)
+GO
 CREATE TABLE [ImpressorasCodigos] (
 [Foto] varchar(100) NULL,
 [Código Impressora] int NULL,
@@ -7877,6 +7893,21 @@ CREATE PROCEDURE [Inserir_Msg_Erro]
 AS
 INSERT INTO [Mensagens de Erro] ([Data/Hora], [Terminal], [Erro], [Formulário], [Objeto], [Executável], [Versão], [Usuário]) VALUES (@DataHora, @Terminal, @Erro, @Formulario, @Objeto, @Executavel, @Versao, @Usuario)
 GO
+CREATE PROCEDURE [HistoricoMovimentacaoEstoque_Insert]
+@Loja int = NULL,
+@CodigoProduto float = NULL,
+@QuantidadeAnterior decimal(18,4) = NULL,
+@QuantidadeMovimentacao decimal(18,4) = NULL,
+@QuantidadeAtual decimal(18,4) = NULL,
+@TipoOperacao varchar(50) = NULL,
+@DescricaoTipoOperacao varchar(255) = NULL,
+@DataCaixa datetime = NULL,
+@NumeroCaixa int = NULL,
+@EstoqueAuxiliar bit = NULL,
+@CodigoEstoqueAuxiliar int = NULL
+AS
+INSERT INTO [HistoricoMovimentacaoEstoque] ([Loja], [CodigoProduto], [QuantidadeAnterior], [QuantidadeMovimentacao], [QuantidadeAtual], [TipoOperacao], [DescricaoTipoOperacao], [DataCaixa], [NumeroCaixa], [EstoqueAuxiliar], [CodigoEstoqueAuxiliar]) VALUES (@Loja, @CodigoProduto, @QuantidadeAnterior, @QuantidadeMovimentacao, @QuantidadeAtual, @TipoOperacao, @DescricaoTipoOperacao, @DataCaixa, @NumeroCaixa, @EstoqueAuxiliar, @CodigoEstoqueAuxiliar)
+GO
 CREATE PROCEDURE [ImpressoraCaracteres]
 @Modelo varchar(100) = NULL
 AS
@@ -10302,7 +10333,7 @@ CREATE PROCEDURE [Inventario_Insert]
 @Operacao2 datetime = NULL,
 @Unidade varchar(255) = NULL
 AS
-INSERT INTO [Inventario] ([Código], [Produto], [Valor], [Operador], [Loja], [Código Inventario], [Motivo], [Estoque], [Unidade]) VALUES (@Código, @Produto, @Valor, @Operador, @Loja, @Código_Inventario, @Motivo, @Estoque, @Unidade)
+INSERT INTO [Inventario] ([Código], [Código Produto], [Produto], [Quantidade Contada], [Quantidade Atual], [Diferença], [Valor], [Operador], [Data], [Loja], [Código Inventario], [Motivo], [Estoque], [Preço Compra], [Unidade]) VALUES (@Código, @Código, @Produto, @ContadaQTDE, @AtualQTDE, @DiferencaQTDE, @Valor, @Operador, @Cotacao, @Loja, @Código_Inventario, @Motivo, @Estoque, @Preço, @Unidade)
 GO
 CREATE PROCEDURE [Inventario_Insert_contagem]
 @Código int = NULL,
