@@ -12,6 +12,9 @@ Imports FORMS = System.Windows.Forms
 Partial Public Class FRM_Vendas_Balcao
     Inherits DevExpress.XtraEditors.XtraForm
 
+    ' the product-options screen the sale opens for a special item, as the touch counter declares it
+    Public FRM_Especial As New FRM_Vendas_Especiais
+
     Friend WithEvents btnMenuFiscalRelatorioComissoesECF As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents lblServico As System.Windows.Forms.Label
     Friend WithEvents Panel3 As System.Windows.Forms.Panel

@@ -12,6 +12,9 @@ Imports ClassesMisterChefNet.Helpers.FidelidadeWebMetodos
 Partial Public Class FRM_Vendas_Cartao_Consumo
     Inherits DevExpress.XtraEditors.XtraForm
 
+    ' the product-options screen the sale opens for a special item, as the touch counter declares it
+    Public FRM_Especial As New FRM_Vendas_Especiais
+
     ''' <summary>
     ''' Declared without an instance, so it stays Nothing until assigned. Forms use this container
     ''' for non-visual components such as timers and image lists.
