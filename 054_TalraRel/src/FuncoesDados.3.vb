@@ -47,7 +47,7 @@ Partial Public Module FuncoesDados
     ''' The objects are late-bound, so Objeto1 needs Text and Objeto2 needs Text, MaxLength,
     ''' PasswordChar, Formatacao, Enabled and Handle.
     ''' </summary>
-    Public Function MudaStatusDigitacao(ByVal Objeto1 As Object, ByVal Objeto2 As Object, ByVal Texto1 As String, ByVal Tamanho2 As Integer, ByVal TextoSenha As String, Optional ByVal Foco As Boolean = False)
+    Public Function MudaStatusDigitacao(ByVal Objeto1 As Object, ByVal Objeto2 As Object, ByVal Texto1 As String, Optional ByVal Tamanho2 As Integer = 0, Optional ByVal TextoSenha As String = "", Optional ByVal Foco As Boolean = False)
         Try
 
             Objeto1.Text = Texto1
@@ -128,7 +128,7 @@ Partial Public Module FuncoesDados
         End Try
     End Function
 
-    Public Function LimpaeFoco(ByVal Objeto As Object, ByVal Limpa As Boolean)
+    Public Function LimpaeFoco(ByVal Objeto As Object, Optional ByVal Limpa As Boolean = False)
         Try
             If Limpa Then
                 Objeto.text = ""

@@ -595,7 +595,7 @@ PrecoAtual:
 
     End Function
 
-    Public Function ReadConfig(Grupo As String, Key As String, ValueDefault As String, arqName As String) As String
+    Public Function ReadConfig(Grupo As String, Key As String, ValueDefault As String, Optional arqName As String = "C:\ms\misterchefnet\misterchefnet.ini") As String
 
         ' On an exception the default value is returned.
         ReadConfig = ValueDefault
