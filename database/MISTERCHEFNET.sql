@@ -4005,7 +4005,7 @@ CREATE TABLE [Movimentação] (
 [Produto] varchar(100) NULL,
 [Nome Produto] varchar(100) NULL,
 [Imposto] decimal(18,4) NULL,
-[Tributo] decimal(18,4) NULL,
+[Tributo] varchar(10) NULL,
 [Contador Inteiros] int NULL,
 [Contador] int NULL,
 [Inteiros] varchar(100) NULL,
@@ -4075,7 +4075,7 @@ CREATE TABLE [Movimentação] (
 [Consumação] varchar(100) NULL,
 [ConsumidoDentroConsumacao] decimal(18,4) NULL,
 [ConsumidoForaConsumacao] decimal(18,4) NULL,
-[Hora] datetime NULL,
+[Hora] varchar(10) NULL,
 [Nome Funcionário] varchar(100) NULL,
 [ServicoConsumacao] decimal(18,4) NULL,
 [ServicoForaConsumacao] decimal(18,4) NULL,
@@ -9400,7 +9400,7 @@ CREATE PROCEDURE [EstoqueSelectProduto]
 @Codigo_Produto_1 int = NULL,
 @Loja_2 int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Codigo_Produto_1 IS NULL OR [CodigoProduto] = @Codigo_Produto_1) AND (@Loja_2 IS NULL OR [Loja] = @Loja_2)
+SELECT * FROM [Estoque] WHERE (@Codigo_Produto_1 IS NULL OR [Código Produto] = @Codigo_Produto_1) AND (@Loja_2 IS NULL OR [Loja] = @Loja_2)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Finalizar]
 @Nº_Caixa int = NULL,
@@ -13398,7 +13398,7 @@ CREATE PROCEDURE [Vendas_Geral_Inserir_Produto]
 @Local_Impressão_9 varchar(255) = NULL,
 @Observação_10 varchar(255) = NULL,
 @Período_11 varchar(255) = NULL,
-@Hora_12 datetime = NULL,
+@Hora_12 varchar(255) = NULL,
 @Observação_Entrega_13 varchar(255) = NULL,
 @Telefone_14 varchar(255) = NULL,
 @Nome_Cliente_15 varchar(255) = NULL,
@@ -13412,7 +13412,7 @@ CREATE PROCEDURE [Vendas_Geral_Inserir_Produto]
 @Cobrar_Consumação_23 bit = NULL,
 @Imposto_24 decimal(18,4) = NULL,
 @Pontos_25 decimal(18,4) = NULL,
-@Tributo_26 decimal(18,4) = NULL,
+@Tributo_26 varchar(255) = NULL,
 @Setor_27 varchar(255) = NULL,
 @Promotor_28 varchar(255) = NULL,
 @Créditos_29 decimal(18,4) = NULL,
@@ -13454,19 +13454,23 @@ CREATE PROCEDURE [Vendas_Geral_Inserir_Produto]
 @GuidAdicional varchar(255) = NULL,
 @Cod_ProdutoHappyHour int = NULL,
 @Formulario varchar(255) = NULL,
+@IdFracao int = NULL,
 @GuidVenda varchar(255) = NULL,
 @AcrescimoFracionado decimal(18,4) = NULL,
 @SubTotalItem decimal(18,4) = NULL,
 @TaxaServicoItem decimal(18,4) = NULL,
-@IdFracao int = NULL,
 @PrecoPromocional decimal(18,4) = NULL,
+@OfertaFidelidadeWeb bit = NULL,
 @CpfNoCupomFiscal varchar(255) = NULL,
+@PontosFidelidade bit = NULL,
 @CodigoIntegracao int = NULL,
 @CodigoExterno varchar(255) = NULL,
 @PagoOnline decimal(18,4) = NULL,
+@CodigoAgenteTuristico int = NULL,
 @ImprimirItem bit = NULL
 AS
 INSERT INTO [Movimentação] ([MESA], [Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Comanda], [Situação], [Local Impressão], [Observação], [Período], [Hora], [Observação Entrega], [telefone], [nomeCliente], [Forma Pagamento], [Operador], [Terminal], [1/3], [Composição], [Contador Inteiros], [Cobrar Serviço], [Cobrar Consumação], [Imposto], [Pontos], [Tributo], [Setor], [Promotor], [Créditos], [Taxa Entrega], [Impresso Fiscal], [Serie Fiscal], [Código Cliente], [Controle], [Troco], [Valor Desconto], [Retirada Balcão], [Horario Previsto], [Baixa de Estoque], [Tablita], [Mesa Original], [Numero Sequencia], [Gerado], [Loja Cliente], [ECF], [Impresso Pendente], [Data Movimento ECF], [Mesa Antes Tranferencia], [Capturado], [Preço Original], [Quantidade Original], [Adicional], [Código Adicional], [AdicionalMinimol], [cpfSocioTorcedor], [descontoSocioTorcedor], [eIngresso], [CPFCNPJ], [numPedido], [Encerrado], [Nome Balcão Pendente], [StatusPedido], [GuidNfe], [GuidAdicional], [Cod_ProdutoHappyHour], [Formulario], [guidVenda], [AcrescimoFracionado], [SubTotalItem], [TaxaServicoItem], [IdFracao], [PrecoPromocional], [CpfNoCupomFiscal], [CodigoIntegracao], [CodigoExterno], [PagoOnline], [ImprimirItem]) VALUES (@Mesa_1, @Garçom_2, @Código_Produto_3, @Nome_Produto_4, @Quantidade_5, @Preço_6, @Comanda_7, @Situação_8, @Local_Impressão_9, @Observação_10, @Período_11, @Hora_12, @Observação_Entrega_13, @Telefone_14, @Nome_Cliente_15, @Forma_Pagamento_16, @Operador_17, @Terminal_18, @1_3_19, @Composição_20, @Contador_Inteiros_21, @Cobrar_Serviço_22, @Cobrar_Consumação_23, @Imposto_24, @Pontos_25, @Tributo_26, @Setor_27, @Promotor_28, @Créditos_29, @Taxa_Entrega_30, @Impresso_Fiscal_31, @Serie_Fiscal_32, @Código_Cliente_33, @Controle_34, @Troco_35, @Valor_Desconto_36, @Retirada_Balcão_37, @Horario_Previsto_38, @Baixa_de_Estoque_39, @Tablita_40, @MesaOriginal_41, @Numero_Sequencia_42, @Gerado, @Loja_Cliente_44, @ECF_45, @Impresso_Pendente_46, @Data_Movimento_ECF_47, @Mesa_Antes_Tranferencia_48, @Capturado_49, @Preco_Original_50, @Quantidade_Original_51, @Adicional_52, @Código_Adicional_53, @AdicionalMinimol_54, @cpfSocioTorcedor_55, @descontoSocioTorcedor_56, @eIngresso_57, @cpfCnpj_58, @numPedido_62, @Encerrado_63, @nomeClientePendente_64, @StatusPedido_65, @GuidNfe_60, @GuidAdicional, @Cod_ProdutoHappyHour, @Formulario, @GuidVenda, @AcrescimoFracionado, @SubTotalItem, @TaxaServicoItem, @IdFracao, @PrecoPromocional, @CpfNoCupomFiscal, @CodigoIntegracao, @CodigoExterno, @PagoOnline, @ImprimirItem)
+SELECT SCOPE_IDENTITY() AS [ID]
 GO
 CREATE PROCEDURE [Vendas_Geral_Troca_Preco_Maior]
 @LeLista decimal(18,4) = NULL,

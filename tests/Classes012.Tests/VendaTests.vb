@@ -1,0 +1,28 @@
+Imports ClassesMisterChefNet
+Imports ClassesMisterChefNet.Configuracoes
+Imports Xunit
+
+Public Class VendaTests
+
+    <Fact>
+    Public Sub J012_7_ItemVendidoNaMesa()
+        Ambiente.Prepara()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 601; DELETE FROM [Movimentação] WHERE [Mesa] = 12; " &
+                          "INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Produto], [Loja], [Preço Venda], [Quantidade Estoque], [Local Impressão], [Cobrar Serviço], [Produto Composto]) " &
+                          "VALUES (601, 'PIZZA MUSSARELA', 'PIZZA MUSSARELA', 1, 25, 10, 'COZINHA', 1, 0); " &
+                          "INSERT INTO [Movimentação] ([MESA], [Mesa Original], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Numero Sequencia], [Situação], [Loja Cliente]) " &
+                          "VALUES (12, '12', 600, 'AGUA', 1, 3, 1, 77, 'MESA ABERTA', 1)") ' table 12 already open with one item
+        ClasseFuncoesGerais.ConfigLoja = "1" ' the store the program loads at start
+        Dim cls As New ClasseFuncoesGerais With {.FrmVenda = "Mesa"} ' the table screen sells
+        Dim vendeu As Boolean
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() vendeu = cls.VendeProdutoMovimento(Config.ConexaoDados, False, "12", "1", "601", "2", "25,00", "0", "MESA ABERTA", "", "1", "", "", "", "", "MARIA", "32",
+                                                                                          False, "1", "", "", "0", False, "", "", "", "0", "0", False, "", True, "", "1", False, "", False, False,
+                                                                                          "14/12/2026", False, False, False, False, "", False, "", ""))
+        Assert.True(mensagens.Count = 0, String.Join(";", mensagens))
+        Assert.True(vendeu)
+        Dim item As DataRow = Ambiente.Consulta("SELECT * FROM [Movimentação] WHERE [Mesa] = 12 AND [Código Produto] = 601").Rows(0)
+        Assert.Equal(2D, CDec(item("Quantidade")))
+        Assert.Equal("PIZZA MUSSARELA", item("Nome Produto"))
+    End Sub
+
+End Class
