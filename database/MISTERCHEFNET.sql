@@ -8430,8 +8430,9 @@ AS
 INSERT INTO [Contas Reimpressas] ([Data/Hora Reimpressão], [Código Loja], [Data Caixa]) VALUES (@Data_Hora_Reimpressão, @Código_Loja, @Data_Caixa)
 GO
 CREATE PROCEDURE [ContasFechadasStatus]
+@Mesa int = NULL
 AS
-SELECT * FROM [Contas Fechadas]
+SELECT * FROM [Contas Fechadas] WHERE [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [ContasFinanceiras_Carrega_BancosBacen]
 @p1 decimal(18,4) = NULL
@@ -13260,6 +13261,14 @@ CREATE PROCEDURE [Transferencia_Mesa_ECF_Insert]
 AS
 INSERT INTO [Transferencia Mesa ECF] ([Quantidade], [Preço], [Loja], [Nº Caixa]) VALUES (@Quantidade, @Preço, @Loja, @Nº_Caixa)
 GO
+CREATE PROCEDURE [Transfere_Mesa]
+@Origem int = NULL,
+@Destino int = NULL,
+@UF varchar(2) = NULL,
+@ComTempECF bit = NULL
+AS
+UPDATE [Movimentação] SET [Mesa] = @Destino, [Mesa Original] = @Destino WHERE [Mesa] = @Origem
+GO
 CREATE PROCEDURE [Transferencia_Mesa_Local_Insert]
 @Origem decimal(18,4) = NULL,
 @Destino decimal(18,4) = NULL,
@@ -13274,11 +13283,11 @@ CREATE PROCEDURE [Transferencia_Mesa_Local_Insert]
 @Caixa datetime = NULL,
 @Caixa2 decimal(18,4) = NULL,
 @Sequencia decimal(18,4) = NULL,
-@Código_Produto float = NULL,
+@Nome_Produto varchar(255) = NULL,
 @arzImpresso bit = NULL,
 @guidVendaGravar varchar(255) = NULL
 AS
-INSERT INTO [Transferencia Mesa] ([Quantidade], [Preço], [Loja], [Código Produto]) VALUES (@Quantidade, @Preço, @Loja, @Código_Produto)
+INSERT INTO [Transferencia Mesa] ([Quantidade], [Preço], [Nome Produto], [Código Produto], [Loja], [Data Caixa]) VALUES (@Quantidade, @Preço, @Nome_Produto, @Codigo, @Loja, @Caixa)
 GO
 CREATE PROCEDURE [TransferenciaEstoques_Insert]
 @Código_Produto float = NULL,
