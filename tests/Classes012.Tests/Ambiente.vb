@@ -25,6 +25,7 @@ Public Module Ambiente
         Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
         If pronto Then Return
         pronto = True
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Directory.Delete(Pasta, True)
         Directory.CreateDirectory(Path.Combine(Pasta, "C:/Ms/MisterChefNet/Logs"))
         Directory.CreateDirectory(Path.Combine(Pasta, "C:/Ms/SelleRioNet"))
         Directory.CreateDirectory(Path.Combine(Pasta, "C:/Ms/dravedex"))
