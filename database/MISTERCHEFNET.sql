@@ -2048,7 +2048,16 @@ CREATE TABLE [Contas Fechadas] (
 [Código Cliente] int NULL,
 [Ordem Nota Fiscal] int NULL,
 [COO] int NULL,
-[Valor Desconto] decimal(18,4) NULL
+[Valor Desconto] decimal(18,4) NULL,
+[Operador] varchar(100) NULL,
+[Período] varchar(100) NULL,
+[Numero Sequencia] int NULL,
+[Operador Desconto] varchar(100) NULL,
+[Motivo Desconto] varchar(255) NULL,
+[Loja Cliente] int NULL,
+[Validador Desconto] varchar(100) NULL,
+[Taxa Entrega] decimal(18,4) NULL,
+[ValorDescontoFidelidade] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Contas Financeiras] (
@@ -9456,25 +9465,26 @@ AS
 DELETE FROM [Fechamento de Caixa]
 GO
 CREATE PROCEDURE [Fechamento_Conta_Mesa_Cartao]
-@Nº_Cupom_1 int = NULL,
-@Mesa_2 int = NULL,
-@Operador_3 varchar(255) = NULL,
-@Período_4 varchar(255) = NULL,
-@Nº_Pessoas_6 int = NULL,
-@Sem_Serviço_8 decimal(18,4) = NULL,
-@Imprimir varchar(255) = NULL,
-@Numero_Sequencia_9 int = NULL,
-@Loja_Cliente_13 varchar(255) = NULL,
-@Nº_Cupom_Central_14 varchar(255) = NULL,
-@Validador_Desconto_15 decimal(18,4) = NULL,
+@Nº_Cupom int = NULL,
+@Mesa int = NULL,
+@Operador varchar(255) = NULL,
+@Período varchar(255) = NULL,
+@Nº_Pessoas int = NULL,
+@Valor_Desconto decimal(18,4) = NULL,
+@Sem_Serviço bit = NULL,
+@Imprimir bit = NULL,
+@Numero_Sequencia int = NULL,
+@Operador_Desconto varchar(255) = NULL,
+@Motivo_Desconto varchar(255) = NULL,
+@Código_Cliente int = NULL,
+@Loja_Cliente int = NULL,
+@Nº_Cupom_Central int = NULL,
+@Validador_Desconto varchar(255) = NULL,
 @Valor_Desconto_Combo decimal(18,4) = NULL,
 @Valor_Taxa_Entrega decimal(18,4) = NULL,
-@Valor_Desconto_7 varchar(255) = NULL,
-@Operador_Desconto_10 varchar(255) = NULL,
-@Motivo_Desconto_11 decimal(18,4) = NULL,
-@Cliente_Desconto_12 decimal(18,4) = NULL
+@Valor_Desconto_Fidelidade decimal(18,4) = NULL
 AS
-SELECT * FROM [Fechamento de Caixa] WHERE (@Nº_Cupom_1 IS NULL OR [Nº Cupom] = @Nº_Cupom_1) AND (@Mesa_2 IS NULL OR [Mesa] = @Mesa_2) AND (@Nº_Pessoas_6 IS NULL OR [Nº Pessoas] = @Nº_Pessoas_6) AND (@Numero_Sequencia_9 IS NULL OR [Numero Sequencia] = @Numero_Sequencia_9) AND (@Loja_Cliente_13 IS NULL OR [Loja Cliente] = @Loja_Cliente_13)
+INSERT INTO [Contas Fechadas] ([Nº Cupom], [Mesa], [Operador], [Período], [Nº Pessoas], [Valor Desconto], [Sem Serviço], [Numero Sequencia], [Operador Desconto], [Motivo Desconto], [Código Cliente], [Loja Cliente], [Nº Cupom Central], [Validador Desconto], [ValorDescontoCombo], [Taxa Entrega], [ValorDescontoFidelidade], [Data/Hora Fechamento]) VALUES (@Nº_Cupom, @Mesa, @Operador, @Período, @Nº_Pessoas, @Valor_Desconto, @Sem_Serviço, @Numero_Sequencia, @Operador_Desconto, @Motivo_Desconto, @Código_Cliente, @Loja_Cliente, @Nº_Cupom_Central, @Validador_Desconto, @Valor_Desconto_Combo, @Valor_Taxa_Entrega, @Valor_Desconto_Fidelidade, GETDATE())
 GO
 CREATE PROCEDURE [Fechamento_Conta_Mudar_Operador]
 @Mesa int = NULL,
@@ -13260,6 +13270,19 @@ CREATE PROCEDURE [Transferencia_Mesa_ECF_Insert]
 @Sequencia decimal(18,4) = NULL
 AS
 INSERT INTO [Transferencia Mesa ECF] ([Quantidade], [Preço], [Loja], [Nº Caixa]) VALUES (@Quantidade, @Preço, @Loja, @Nº_Caixa)
+GO
+CREATE PROCEDURE [Muda_Situacao_Mesa]
+@Situacao varchar(50) = NULL,
+@Mesa int = NULL,
+@COO varchar(50) = NULL,
+@SerieECF varchar(100) = NULL
+AS
+UPDATE [Movimentação] SET [Situação] = @Situacao WHERE [Mesa] = @Mesa
+GO
+CREATE PROCEDURE [Seleciona_Sequencia_Mesa]
+@Mesa int = NULL
+AS
+SELECT MAX([Numero Sequencia]) AS [Sequencia] FROM [Movimentação] WHERE [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Transfere_Mesa]
 @Origem int = NULL,

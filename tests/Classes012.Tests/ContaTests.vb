@@ -5,10 +5,10 @@ Imports Xunit
 Public Class ContaTests
 
     <Fact>
-    Public Sub J012_8_ContaDaMesaTransferida()
+    Public Sub J012_8_ContaDaMesaTransferidaEFechada()
         Ambiente.Prepara()
         ClasseFuncoesGerais.ConfigLoja = "1" ' the store the program loads at start
-        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (21, 22); " &
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (21, 22); DELETE FROM [Contas Fechadas] WHERE [Mesa] IN (21, 22); " &
                           "INSERT INTO [Movimentação] ([MESA], [Mesa Original], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Numero Sequencia], [Situação], [Loja Cliente]) " &
                           "VALUES (21, '21', 600, 'AGUA', 2, 3, 1, 78, 'MESA ABERTA', 1)") ' table 21 open with its account
         Dim cls As New ClasseFuncoesGerais With {.FrmVenda = "Mesa"}
@@ -19,6 +19,20 @@ Public Class ContaTests
         Assert.True(transferiu)
         Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Movimentação] WHERE [Mesa] = 21").Rows.Count)
         Assert.Equal(2D, CDec(Ambiente.Consulta("SELECT [Quantidade] FROM [Movimentação] WHERE [Mesa] = 22").Rows(0)(0)))
+
+        ' the account is closed for 2 people, without printing: a receipt number and the closed
+        ' account's row, and the table's items marked with the closing situation
+        Dim fechou As Boolean
+        mensagens = Ambiente.FechandoMensagens(Sub() fechou = cls.NumeroContaInsert(Config.ConexaoDados, "22", "2", "0", False, "", "0", "", False, False, "Rot: 1",
+                                                                                     "C:\Ms\Misterchefnet\Misterchefnet.ini", "", "", "MARIA", "", "CONTA FECHADA", "0", "32", "", "SP",
+                                                                                     False, False, "", "", "", "", "", "", False, False, False, "", ""))
+        Assert.True(mensagens.Count = 0, String.Join(";", mensagens))
+        Assert.True(fechou)
+        Dim conta As DataRow = Ambiente.Consulta("SELECT * FROM [Contas Fechadas] WHERE [Mesa] = 22").Rows(0)
+        Assert.Equal(2, CInt(conta("Nº Pessoas")))
+        Assert.Equal(78, CInt(conta("Numero Sequencia")))
+        Assert.Equal(Config.CupomPgto, CStr(conta("Nº Cupom")))
+        Assert.Equal("CONTA FECHADA", Ambiente.Consulta("SELECT [Situação] FROM [Movimentação] WHERE [Mesa] = 22").Rows(0)(0))
     End Sub
 
 End Class
