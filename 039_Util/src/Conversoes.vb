@@ -92,6 +92,13 @@ Namespace Conversoes
             Return CDbl2(Texto)
         End Function
 
+        ''' <summary>
+        ''' True when the number has a fractional part: "1,5" gives True, "2" and "2,000" False.
+        ''' </summary>
+        Public Function VerificaDecimais(ByVal Texto As String) As Boolean
+            Return CDbl2(Texto) <> Int(CDbl2(Texto))
+        End Function
+
         Public Function C_dblCampo(ByVal Campo As String) As Double
             Try
                 If Campo = Nothing Then Return 0

@@ -16,7 +16,7 @@ Partial Public Class ClasseFuncoesGerais
     ''' them first. The result is True when a row came back, or when no row came back but
     ''' IgualCampoBD is True. It is False after any exception.
     ''' </summary>
-    Public Function CampoOptional(ByVal StringConnR As String, ByVal Comando As String, ByVal TemWEB As Boolean, ByVal IgualCampoBD As Boolean, ByVal Campo1 As String, Optional ByVal Campo2 As String = "", Optional ByVal Campo3 As String = "", Optional ByVal Campo4 As String = "",
+    Public Function CampoOptional(ByVal StringConnR As String, ByVal Comando As String, Optional ByVal TemWEB As Boolean = False, Optional ByVal IgualCampoBD As Boolean = False, Optional ByVal Campo1 As String = "", Optional ByVal Campo2 As String = "", Optional ByVal Campo3 As String = "", Optional ByVal Campo4 As String = "",
                                       Optional ByVal Campo5 As String = "",
                                       Optional ByVal Campo6 As String = "",
                                       Optional ByVal Campo7 As String = "",

@@ -218,7 +218,7 @@ Namespace ClassesMisterChefNet
         ''' <param name="arqName">String com o Nome do arquivo</param>
         ''' <returns>Boolean</returns>
         ''' <remarks></remarks>
-        Public Function WriteConfig(ByVal Grupo As String, ByVal Chave As String, ByVal ValorPadrao As String, ByVal arqName As String) As Boolean
+        Public Function WriteConfig(ByVal Grupo As String, ByVal Chave As String, ByVal ValorPadrao As String, Optional ByVal arqName As String = "C:\ms\sellerionet\sellerionet.ini") As Boolean
             Dim Retorno As Boolean = False
             Dim NumCharWritten As Integer
             ' Same as EscreveDadoArquivoIni: always True.

@@ -119,7 +119,7 @@ Partial Public Class ClasseFuncoesGerais
         End Try
     End Function
 
-    Public Function ReadConfig(ByVal Grupo As String, ByVal Key As String, ByVal ValueDefault As String, ByVal arqName As String) As String
+    Public Function ReadConfig(ByVal Grupo As String, ByVal Key As String, ByVal ValueDefault As String, Optional ByVal arqName As String = "C:\ms\sellerionet\sellerionet.ini") As String
         Dim funcRetorno As String = ValueDefault
         Try
             ' On an exception the caller still gets ValueDefault.

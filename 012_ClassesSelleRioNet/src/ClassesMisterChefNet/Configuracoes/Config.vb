@@ -1088,7 +1088,7 @@ Namespace ClassesMisterChefNet.Configuracoes
         ''' was set. An unknown value shows a message box, returns False and leaves msMODO_SISTEMA
         ''' unchanged. An array with fewer than two elements throws IndexOutOfRangeException.
         ''' </summary>
-        Public Shared Function DefineModoSistema(ByVal args() As String) As Boolean
+        Public Shared Function DefineModoSistema(ByVal ParamArray args() As String) As Boolean
 
             ' The comparison ignores case, and it strips leading and trailing '/' and '-'. So
             ' "/pdv", "-PDV" and "pdv" all match "PDV".
@@ -1308,7 +1308,7 @@ Namespace ClassesMisterChefNet.Configuracoes
         Public Shared Function LeDadoArquivoIni(ByVal GrupoINI As String, _
                                      ByVal ChaveINI As String, _
                                      ByVal ValorPadraoINI As String, _
-                                     ByVal ArquivoINI As String) As String
+                                     Optional ByVal ArquivoINI As String = arqConfig) As String
             '
             ' Esta função faz a leitura de um arquivo INI
             ' e devolve um valor alfanumérico.
