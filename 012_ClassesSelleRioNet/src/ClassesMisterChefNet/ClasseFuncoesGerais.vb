@@ -372,6 +372,30 @@ Partial Public Class ClasseFuncoesGerais
     End Function
 
     ''' <summary>
+    ''' The settings load under the name some programs call it by.
+    ''' </summary>
+    Public Function ConfiguracaoTeltaBex(ByVal CrgWeb As Boolean, Optional ByVal pSistemaAberto As Boolean = False) As Boolean
+        Return ConfiguracaoMrCHEF(CrgWeb, pSistemaAberto)
+    End Function
+
+    ''' <summary>
+    ''' Waits for a component's work under Trava: a Thread is started (if not yet) and joined up to
+    ''' Tempo milliseconds (0: until it ends), with the wait cursor when MostraCursor; work done in
+    ''' the component's constructor is already over. False when the wait ran out.
+    ''' </summary>
+    Public Function ThreadComponente(ByVal Trava As Object, ByVal Componente As Object, ByVal Aguardar As Boolean, ByVal Mensagem As String, ByVal MostraCursor As Boolean, ByVal Tempo As Integer) As Boolean
+        ThreadComponente = True
+        Dim tr As Threading.Thread = TryCast(Componente, Threading.Thread)
+        If tr Is Nothing Then Exit Function
+        SyncLock Trava
+            If MostraCursor Then Cursor.Current = Cursors.WaitCursor
+            If tr.ThreadState = Threading.ThreadState.Unstarted Then tr.Start()
+            If Aguardar Then ThreadComponente = If(Tempo > 0, tr.Join(Tempo), tr.Join(Threading.Timeout.Infinite))
+            If MostraCursor Then Cursor.Current = Cursors.Default
+        End SyncLock
+    End Function
+
+    ''' <summary>
     ''' Builds the SAT configuration from the first row of ConfiguracoesSat_Seleciona. With no row,
     ''' Config.ConfiguracoesSat is left unchanged.
     ''' </summary>

@@ -121,6 +121,8 @@ Namespace ClassesMisterChefNet.Configuracoes
         Public Const arqAvisoCancelamentoDebitoTaxaPropaganda = "c:\ms\misterchefnet\Retaguarda\Arquivos\aviso_cancelamento_debito_taxa_propaganda.txt"
         Public Const arqECFINI = "c:\ms\misterchefnet\PDV\ECF.ini"
         Public Shared arqECFseg As String = "c:\ms\misterchefnet\PDV\ECF.seg"
+        Public Shared ECF_Ultima_Reducao_Z, ECF_Ultimo_ENI As String
+        Public Shared Property TempoEsperaThreadGerarPaf As Integer = 0
 
         Public Const arqECFINIBKP = "c:\ms\misterchefnet\PDV\ECF.~ni"
 
