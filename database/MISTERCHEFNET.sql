@@ -805,9 +805,9 @@ CREATE TABLE [ComboSubgrupo] (
 )
 GO
 CREATE TABLE [CombosVendidos local] (
-[ID] int IDENTITY(1,1) NOT NULL,
+[ID] uniqueidentifier NOT NULL,
 [ControleCombo] int NULL,
-[NSU] bit NULL DEFAULT 0,
+[NSU] int NULL DEFAULT 0,
 [NumLoja] int NULL,
 [NumSerieECF] varchar(100) NULL,
 [COO] int NULL,
@@ -827,7 +827,7 @@ CONSTRAINT [PK_CombosVendidos local] PRIMARY KEY ([ID])
 )
 GO
 CREATE TABLE [CombosVendidosItens Local] (
-[ComboVendidoId] int NULL,
+[ComboVendidoId] uniqueidentifier NULL,
 [NumItem] varchar(100) NULL,
 [ComboId] int NULL,
 [CodigoProduto] int NULL,

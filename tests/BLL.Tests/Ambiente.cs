@@ -1,12 +1,15 @@
 using System;
+using System.Collections.Generic;
 using System.Data;
 using System.Data.SqlClient;
 using System.Diagnostics;
 using System.Globalization;
 using System.IO;
+using System.Linq;
 using System.Net.Sockets;
 using System.Runtime.InteropServices;
 using System.Threading;
+using System.Windows.Forms;
 using Xunit;
 
 // Config is read once per process, from the working folder, so the tests share one and run one at
@@ -66,6 +69,29 @@ namespace BLL.Tests
                 using (Process p = Process.Start(new ProcessStartInfo("bash", "\"" + script + "\"") { UseShellExecute = false }))
                     p.WaitForExit();
             }
+        }
+
+        /// <summary>
+        /// Runs acao and closes each message box it shows, as a user pressing OK; returns their
+        /// texts.
+        /// </summary>
+        public static List<string> FechandoMensagens(Action acao)
+        {
+            var textos = new List<string>();
+            using (var relogio = new System.Windows.Forms.Timer { Interval = 100 })
+            {
+                relogio.Tick += (s, e) =>
+                {
+                    foreach (Form f in Application.OpenForms.Cast<Form>().ToList())
+                    {
+                        textos.Add(string.Join(" ", f.Controls.Cast<Control>().Select(c => c.Text)) + f.Text);
+                        f.Close();
+                    }
+                };
+                relogio.Start();
+                acao();
+            }
+            return textos;
         }
 
         /// <summary>

@@ -93,7 +93,8 @@ namespace BLL.Tests
         {
             Ambiente.Prepara();
             var vendido = new ComboVendido { NumLoja = 1, NSU = 9053, CodigoCombo = 2, ValorDesconto = 3.5m, DataVenda = DateTime.Now.ToString(), NumSerieECF = "", GuidVenda = Guid.NewGuid(), Itens = new List<CombosVendidosItem> { new CombosVendidosItem { CodigoProduto = 10, Preco = 8, Quantidade = 1 } } };
-            new ComboDAL().GravarCombosVendidos(new List<ComboVendido> { vendido });
+            // a failed write is shown in a message box: closed as a user would, and none expected
+            Assert.Empty(Ambiente.FechandoMensagens(() => new ComboDAL().GravarCombosVendidos(new List<ComboVendido> { vendido })));
             Assert.Equal(1, vendido.ControleCombo);
             var combo = new Combo();
             combo.AtualizarCooGecf("SER053", 123, 1, 9053);

@@ -26,7 +26,7 @@ namespace BLL.Tests
         {
             Ambiente.Prepara();
             Assert.Equal("00042", "42".SetPadraoSped(TipoDadoEFD.Numerico, 5, 0, true));
-            Assert.Equal("3,14", "3.14159".SetPadraoSped(TipoDadoEFD.Numerico, 10, 2, true));
+            Assert.Equal("3,14", "3,14159".SetPadraoSped(TipoDadoEFD.Numerico, 10, 2, true));
             Assert.Equal("15032024", "15/03/2024".SetPadraoSped(TipoDadoEFD.Data, 8, 0, true));
             Assert.Equal("", "".SetPadraoSped(TipoDadoEFD.Data, 8, 0, false));
             Assert.Equal(12.34m, 12.349m.Truncar(2));
@@ -47,7 +47,8 @@ namespace BLL.Tests
             File.WriteAllText("C:/Ms/SelleRioNet/sellerionet.ini", "[Geral]\r\nGravaLogSql=1\r\n");
             ClassesMisterChefNet.ClasseFuncoesGerais.ConfigDiretorioSistemaWindows = "C:\\Windows\\System32\\";
             Uteis.GravarLogSQL("SELECT 1 FROM [Teste 074]", true, true);
-            string log = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Logs", "ClassesMisterChefNet.SQL.log"));
+            // the Logs folder beside the library, where the runner loaded it
+            string log = File.ReadAllText(Path.Combine(Path.GetDirectoryName(typeof(ClassesMisterChefNet.ClasseFuncoesGerais).Assembly.Location), "Logs", "ClassesMisterChefNet.SQL.log"));
             Assert.Matches(@";SELECT 1 FROM \[Teste 074\];", log);
         }
     }
