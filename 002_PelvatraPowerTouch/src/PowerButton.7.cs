@@ -32,12 +32,17 @@ namespace Pelvatra.PowerTouch
 	namespace PowerButtonEnum
 	{
 		// Beside the first members, the names the button's code and the forms use, each equal to
-		// the member it names (DropdownList, BushDownMenu and RightClick are the split button).
+		// the member it names (DropdownList, BushDownMenu and RightClick are the split button), or a
+		// value of its own where it names none of them.
 		public enum asdAppearanceStyle
 		{
 			Office2003Style = 1,
 			DefaultStyle = 0,
 			asdDefault = DefaultStyle,
+			ApplicationAppearance = DefaultStyle,
+			asSimpleButton = DefaultStyle,
+			Clear = 2, Filled = 3, Gradient = 4, Paint = 5, asdExtraSmall = 6, asdFlatCorporateStyle = 7,
+			asdMenuBarAppearance = 8, asdNoneGradient = 9, asdRaised = 10, asdWindowsXPProfessional = 11,
 		}
 		
 		public enum asdBorderStyle
@@ -49,6 +54,9 @@ namespace Pelvatra.PowerTouch
 			DoubleLine = 4,
 			asdBorderStyleFlat = Solid,
 			asdSingle = Solid,
+			asNoBorder = None, asdBorderNone = None, asdNoBorder = None, asdNoBorders = None,
+			Normal = Solid, Rectangle = Solid, asdBorder = Solid, asdBorderSolid = Solid, asdStandard = Solid,
+			Button = 5,
 		}
 		
 		public enum asdClickSound
@@ -57,7 +65,10 @@ namespace Pelvatra.PowerTouch
 			Sound1 = 1,
 			Sound2 = 2,
 			Custom = 99,
-			asdDefaultSound = Sound1
+			asdDefaultSound = Sound1,
+			Default = Sound1, Normal = Sound1,
+			None = NoSound, asdNone = NoSound, asclkNoSound = NoSound, asdClickNone = NoSound, Disable = NoSound, Unavailable = NoSound,
+			asdClickSoundSystem = 3
 		}
 
 		public enum asdFlatStyle
@@ -70,6 +81,10 @@ namespace Pelvatra.PowerTouch
       XPPopup = 5,
 			Gradient = XPStyle,
 			asdDefault = XPStyle,
+			asdFlat = Flat, asdFlatNormal = Flat,
+			asdStandard = Standard, asdFlatStandard = Standard,
+			asdFlatOnMouseIn = Popup, asFSBorderHot = Popup,
+			Opaque = 6,
 		}
 		
 		public enum asdGradientFillStyle
@@ -92,6 +107,9 @@ namespace Pelvatra.PowerTouch
 			GradientStyleVariant4 = 3,
 			asdGradientStyleVariant1 = GradientStyleVariant1,
 			asdVariant2 = GradientStyleVariant2,
+			Variant_2 = GradientStyleVariant2,
+			Diagonal = 4, Haze = 5, Mirror = 6, Pulse = 7, asGSTLinearUp = 8, asdDoped = 9, asdDownMenuBarVariant = 10,
+			asdFromTopLeftToBottomRight = 11, asdLightInnerEdge = 12, asdReverse = 13, asdVertVariantTopUp = 14,
 		}
 		
 		public enum asdImageEffect
@@ -103,6 +121,12 @@ namespace Pelvatra.PowerTouch
 			asdSimilarToWindows = 4,
 			asdImageEffectNone = NoEffect,
 			asdAdjustedPosition = Popup,
+			Default = NoEffect,
+			asMoveDown = Popup, asdMoveDown = Popup, asdPush = Popup, asdRaise = Popup, whenMouseOver_ImageRelief = Popup,
+			Brightness = Lighter, asdBrightenEffect = Lighter, asdImageBrighten = Lighter, asdImageLighten = Lighter, asdLighten = Lighter,
+			asdDarken = Darker, asdDarkenEffect = Darker,
+			FadeAlpha = 5, MoveDown1px_Right1px_FadeAlpha = 6, Sharpen = 7, Smooth = 8, Underline = 9, asUnderLine = Underline,
+			Zoom = 10, asdZoom = Zoom, asdGrayscale = 11, asdShrink = 12, whenMouseDown_ImageDisabled = 13,
 		}
 		
 		public enum asdTranslucentStyle
@@ -117,7 +141,8 @@ namespace Pelvatra.PowerTouch
 		{
 			Normal = 0,
 			Stretched = 1,
-			asdImageStyle3D = 2
+			asdImageStyle3D = 2,
+			FixedSizeProportionate = Normal
 		}
 		
 		public enum asdMenuButtonStyle
@@ -127,7 +152,10 @@ namespace Pelvatra.PowerTouch
 			asdStyle3 = 2,
 			DropdownList = PushButtonAndDropdownMenu,
 			BushDownMenu = PushButtonAndDropdownMenu,
-			RightClick = PushButtonAndDropdownMenu
+			RightClick = PushButtonAndDropdownMenu,
+			asdDefault = PushButtonAndDropdownMenu, SplitButton = PushButtonAndDropdownMenu, asdSeparateMenuButton = PushButtonAndDropdownMenu,
+			PullDownMenu = DropdownMenu, asMenuButton = DropdownMenu,
+			Bar = 3, Triangle = 4, asdSmall = 5
 		}
 		
 		public enum asdXPColorScheme
@@ -136,9 +164,18 @@ namespace Pelvatra.PowerTouch
 			OliveGreen = 1,
 			Silver = 2,
 			AutoDetect = 3,
-			asdDefault = AutoDetect
+			asdDefault = AutoDetect,
+			Default = AutoDetect,
+			Color_Normal = Blue, XPDefault = Blue, asXPBlue = Blue, asdBlue = Blue,
+			None = 4, asdNone = None, asdXPNone = None, xpcNone = None, asdNoXPCorporateScheme = None
 		}
 		
+		// Bevel is a width in pixels; not caring about it leaves the button's own width.
+		public enum asdBevel
+		{
+			asDontCare = 1
+		}
+
 		public enum asdMenuAlignment
 		{
 			LeftAligned = 0,
