@@ -38,6 +38,13 @@ namespace DevExpress.XtraEditors.Mask
 
 namespace DevExpress.XtraEditors.Controls
 {
+    public class ChangingEventArgs : CancelEventArgs
+    {
+        public ChangingEventArgs(object oldValue, object newValue) { OldValue = oldValue; NewValue = newValue; }
+        public object OldValue { get; }
+        public object NewValue { get; set; }
+    }
+    public delegate void ChangingEventHandler(object sender, ChangingEventArgs e);
     public enum ButtonPredefines { Close, Right, Left, Up, Down, OK, Plus, Minus, Undo, Redo, Ellipsis, Combo, Delete, Search, Clear, DropDown, SpinUp, SpinDown, SpinLeft, SpinRight, Glyph }
     public enum CheckStyles { Standard, Radio, UserDefined, Style1, Style2, Style3, Style4, Style5, Style6, Style7, Style8, Style9, Style10, Style11, Style12, Style13, Style14, Style15, Style16 }
     public enum PopupBorderStyles { Default, Simple, Flat, Style3D, NoBorder, Office2003, Standard, UltraFlat }
@@ -487,14 +494,6 @@ namespace DevExpress.XtraEditors
         public object GetEditingControlFormattedValue(DataGridViewDataErrorContexts context) => Text;
         public void PrepareEditingControlForEdit(bool selectAll) { Inner.Focus(); if (selectAll && Inner is TextBoxBase t) t.SelectAll(); }
     }
-
-    public class ChangingEventArgs : CancelEventArgs
-    {
-        public ChangingEventArgs(object oldValue, object newValue) { OldValue = oldValue; NewValue = newValue; }
-        public object OldValue { get; }
-        public object NewValue { get; set; }
-    }
-    public delegate void ChangingEventHandler(object sender, ChangingEventArgs e);
 
     public class TextEdit : BaseEdit
     {

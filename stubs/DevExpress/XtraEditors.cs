@@ -60,6 +60,8 @@ namespace DevExpress.XtraEditors
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public string ToolTip { get; set; }
         public ToolTipIconType ToolTipIconType { get; set; }
+        public IStyleController StyleController { get; set; }
+        public System.Drawing.Drawing2D.DashStyle LineStyle { get; set; }
         public LabelAutoSizeMode AutoSizeMode
         {
             get => sizeMode;

@@ -36,6 +36,7 @@ namespace DevExpress.XtraGrid
         public GridLevelNode LevelTree { get; } = new GridLevelNode();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public ToolTipController ToolTipController { get; set; }
+        public object MenuManager { get; set; }
         public ControlNavigator EmbeddedNavigator { get; } = new ControlNavigator();
         public bool UseEmbeddedNavigator { get; set; }
         public DefaultBoolean AllowRestoreSelectionAndFocusedRow { get; set; }
@@ -192,7 +193,7 @@ namespace DevExpress.XtraGrid.Columns
     {
         public bool AllowEdit { get; set; } = true;
         public bool AllowFocus { get; set; } = true;
-        public bool AllowGroup { get; set; } = true;
+        public DefaultBoolean AllowGroup { get; set; }
         public bool AllowIncrementalSearch { get; set; } = true;
         public DefaultBoolean AllowMerge { get; set; }
         public bool AllowMove { get; set; } = true;
@@ -599,6 +600,7 @@ namespace DevExpress.XtraGrid.Views.Base
             building = false;
         }
 
+        public void Focus() => grid.Focus();
         void Focus(int rowHandle)
         {
             if (rowHandle == focused) return;
@@ -941,7 +943,8 @@ namespace DevExpress.XtraGrid.Views.Grid
     public class GridOptionsView
     {
         internal Action Changed;
-        bool footer, groupPanel = true, indicator = true, even, odd, autoWidth = true, hLines = true, vLines = true;
+        bool footer, groupPanel = true, indicator = true, even, odd, autoWidth = true;
+        DefaultBoolean hLines, vLines;
         void Set(ref bool f, bool v) { f = v; Changed?.Invoke(); }
         public bool ColumnAutoWidth { get => autoWidth; set => Set(ref autoWidth, value); }
         public bool EnableAppearanceEvenRow { get => even; set => Set(ref even, value); }
@@ -952,12 +955,14 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool ShowFooter { get => footer; set => Set(ref footer, value); }
         public bool ShowGroupExpandCollapseButtons { get; set; } = true;
         public bool ShowGroupPanel { get => groupPanel; set => Set(ref groupPanel, value); }
-        public bool ShowHorizontalLines { get => hLines; set => Set(ref hLines, value); }
-        public bool ShowVerticalLines { get => vLines; set => Set(ref vLines, value); }
+        // Lines show unless set to False.
+        public DefaultBoolean ShowHorizontalLines { get => hLines; set { hLines = value; Changed?.Invoke(); } }
+        public DefaultBoolean ShowVerticalLines { get => vLines; set { vLines = value; Changed?.Invoke(); } }
         public bool ShowIndicator { get => indicator; set => Set(ref indicator, value); }
         public bool ShowColumnHeaders { get; set; } = true;
         public bool ShowGroupedColumns { get; set; }
-        public bool ShowHorzLines { get => ShowHorizontalLines; set => ShowHorizontalLines = value; }
+        public bool ShowHorzLines { get => hLines != DefaultBoolean.False; set => ShowHorizontalLines = value ? DefaultBoolean.True : DefaultBoolean.False; }
+        internal bool ShowVertLines => vLines != DefaultBoolean.False;
         public bool ShowFilterPanel { get; set; } = true;
         public bool AllowCellMerge { get; set; }
         public DevExpress.XtraEditors.Controls.FilterButtonShowMode HeaderFilterButtonShowMode { get; set; }
@@ -1025,6 +1030,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridOptionsPrint OptionsPrint { get; } = new GridOptionsPrint();
         public GridOptionsSelection OptionsSelection { get; } = new GridOptionsSelection();
         public GridOptionsView OptionsView { get; } = new GridOptionsView();
+        public object Images { get; set; }
         public GridSummaryItemCollection GroupSummary { get; } = new GridSummaryItemCollection();
         public GroupFooterShowMode GroupFooterShowMode { get; set; }
         public DrawFocusRectStyle FocusRectStyle { get; set; }
@@ -1061,8 +1067,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             grid.MultiSelect = OptionsSelection.MultiSelect;
             grid.RowHeadersVisible = OptionsView.ShowIndicator;
             grid.AutoSizeColumnsMode = OptionsView.ColumnAutoWidth ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
-            grid.CellBorderStyle = OptionsView.ShowHorizontalLines && OptionsView.ShowVerticalLines ? DataGridViewCellBorderStyle.Single
-                : OptionsView.ShowHorizontalLines ? DataGridViewCellBorderStyle.SingleHorizontal : OptionsView.ShowVerticalLines ? DataGridViewCellBorderStyle.SingleVertical : DataGridViewCellBorderStyle.None;
+            grid.CellBorderStyle = OptionsView.ShowHorzLines && OptionsView.ShowVertLines ? DataGridViewCellBorderStyle.Single
+                : OptionsView.ShowHorzLines ? DataGridViewCellBorderStyle.SingleHorizontal : OptionsView.ShowVertLines ? DataGridViewCellBorderStyle.SingleVertical : DataGridViewCellBorderStyle.None;
             Style(grid.DefaultCellStyle, Appearance.Row);
             grid.AlternatingRowsDefaultCellStyle = new DataGridViewCellStyle();
             if (OptionsView.EnableAppearanceOddRow) Style(grid.AlternatingRowsDefaultCellStyle, Appearance.OddRow);

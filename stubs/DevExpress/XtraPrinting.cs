@@ -263,7 +263,8 @@ namespace DevExpress.XtraPrinting
         public bool Landscape { get; set; }
         public PaperKind PaperKind { get; set; } = PaperKind.A4;
         public Margins Margins { get; set; } = new Margins(100, 100, 100, 100);
-        public PageHeaderFooter PageHeaderFooter { get; set; }
+        // object, as forms assign either a PageHeaderFooter or a BrickGraphics to it.
+        public object PageHeaderFooter { get; set; }
         public event CreateAreaEventHandler CreateMarginalHeaderArea, CreateMarginalFooterArea, CreateReportHeaderArea, CreateReportFooterArea, CreateInnerPageHeaderArea, CreateDetailArea, CreatePageHeaderArea;
         internal BrickGraphics MarginalHeader, MarginalFooter, ReportHeader, ReportFooter, InnerHeader, PageHeader, Detail;
         internal ColumnView View => (Component as XtraGrid.GridControl)?.MainView as ColumnView;
@@ -340,7 +341,7 @@ namespace DevExpress.XtraPrinting
                 y = Draw(g, link?.Detail, m.Left, y, pages);
                 Draw(g, link?.ReportFooter, m.Left, y, pages);
             }
-            var footer = link?.PageHeaderFooter?.Footer;
+            var footer = (link?.PageHeaderFooter as PageHeaderFooter)?.Footer;
             if (footer != null)
                 using (var f = new StringFormat { Alignment = footer.LineAlignment == BrickAlignment.Far ? StringAlignment.Far : footer.LineAlignment == BrickAlignment.Center ? StringAlignment.Center : StringAlignment.Near })
                     g.DrawString(string.Join("   ", footer.Content.Select(c => string.Format(c, page, pages))), footer.Font, Brushes.Black, new RectangleF(m.Left, m.Bottom + 4, m.Width, rowH), f);

@@ -53,7 +53,7 @@ namespace DevExpress.XtraTab
         public XtraTabControl()
         {
             Appearance.Changed += (s, e) => Appearance.ApplyTo(this);
-            SelectedIndexChanged += (s, e) => { var prev = shown; shown = SelectedTab as XtraTabPage; SelectedPageChanged?.Invoke(this, new TabPageChangedEventArgs(prev, shown)); };
+            SelectedIndexChanged += (s, e) => { var prev = shown; shown = SelectedTab as XtraTabPage; SelectedPageChanged?.Invoke(this, new TabPageChangedEventArgs(prev, shown)); Selected?.Invoke(this, new TabPageEventArgs(shown)); };
         }
         public new AppearanceObject Appearance { get; } = new AppearanceObject();
         public PageAppearance AppearancePage { get; } = new PageAppearance();
@@ -61,6 +61,7 @@ namespace DevExpress.XtraTab
         public string PaintStyleName { get; set; } = "";
         public DevExpress.XtraEditors.Controls.BorderStyles BorderStyle { get; set; }
         public event TabPageChangedEventHandler SelectedPageChanged;
+        public new event TabPageEventHandler Selected;
         public XtraTabPage SelectedTabPage { get => SelectedTab as XtraTabPage; set => SelectedTab = value; }
         public int SelectedTabPageIndex { get => SelectedIndex; set => SelectedIndex = value; }
         public TabHeaderLocation HeaderLocation
