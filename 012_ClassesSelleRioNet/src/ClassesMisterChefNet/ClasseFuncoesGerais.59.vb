@@ -233,6 +233,23 @@ Partial Public Class ClasseFuncoesGerais
 		LimparNumeros = C_intCampo(strRetorno)
 	End Function
 
+	''' <summary>
+	''' The routine the screens name before a step (UsarCLS.RotinaErro = "..."), one for the program.
+	''' </summary>
+	Public Shared RotinaErro As String
+
+	Public Function C_numCampo(ByVal Campo As String, Optional ByVal ComNull As Boolean = False) As String
+		Return Converters.C_numCampo(Campo, ComNull)
+	End Function
+
+	Public Function C_strCampo(ByVal Campo As String, Optional ByVal ComNull As Boolean = False, Optional ByVal TipoCase As Integer = 1, Optional ByVal ComCRH34 As Boolean = False) As String
+		Return Converters.C_strCampo(Campo, ComNull, TipoCase, ComCRH34)
+	End Function
+
+	Public Function C_dateCampo(Optional ByVal Campo As String = Nothing) As String
+		Return Converters.C_dateCampo(Campo)
+	End Function
+
 	Public Function C_intCampo(ByVal Campo As String) As Integer
 		Try
 			If Campo = Nothing Then Return 0

@@ -12,6 +12,7 @@ Namespace ClassesMisterChefNet.Configuracoes
     ''' initializer happens before the constructor restores the INI backup.
     ''' </summary>
     Public Class Config
+        Inherits BancoDados.Util.DBUtil
 
         Public Shared Property NomeMaquinaToPay As String
         Public Shared Property UsarIntegracaoToPay As Boolean
