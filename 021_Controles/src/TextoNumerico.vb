@@ -644,6 +644,7 @@ Public Class TextoNumerico
         Percentual = Numerico_Virgula
         Percentual2 = Numerico_Virgula
         PercentualDuasCasas = Numerico_Virgula
+        PermitirDecimal = Numerico_Virgula
         Porcentagem = Numerico_Virgula
         Porcentagem_2Casas = Numerico_Virgula
         Porcento = Numerico_Virgula

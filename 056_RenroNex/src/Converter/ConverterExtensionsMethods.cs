@@ -179,6 +179,14 @@ namespace RenroNex.Extensions
 
 
         /// <summary>
+        /// The value as ToDecimal reads it, rounded to casas decimal places.
+        /// </summary>
+        public static decimal ToDecimal(this string value, int casas)
+        {
+            return Math.Round(value.ToDecimal(), casas, MidpointRounding.AwayFromZero);
+        }
+
+        /// <summary>
         /// Converter o valor do Objeto em uma decimal quando for nulo retorna 0
         /// </summary>
         public static decimal ToDecimal(this string value)

@@ -179,6 +179,15 @@ namespace RenroNex.Extensions
     public static class StringExtensionMethods
     {
         /// <summary>
+        /// Control characters (the NULs a DLL leaves in a buffer) dropped and the spaces around
+        /// trimmed: a "00" return code read from a padded buffer compares as "00".
+        /// </summary>
+        public static string RemoveInvalidCharacters(this string value)
+        {
+            return value == null ? null : new string(value.Where(c => !char.IsControl(c)).ToArray()).Trim();
+        }
+
+        /// <summary>
         /// Base64 text back to the UTF-8 text it holds.
         /// </summary>
         public static string Base64Decode(this string value)

@@ -27,6 +27,25 @@ namespace BellaTo.Enumerator
         [AmbientValue("1"), Description("1 - Cancelar Débito")]
         CancelarDebitoSitef = 12,
         [AmbientValue("2"), Description("2 - Cancelar Crédito")]
-        CancelarCreditoSitef = 13
+        CancelarCreditoSitef = 13,
+        /// <summary>
+        /// The names the program's payment screens compare with: each equal to the form it names
+        /// (with its attributes, as the value's name may read as either), or a value of its own
+        /// where it names none of the above.
+        /// </summary>
+        [AmbientValue("2"), Description("1 - CARTÃO DE DÉBITO")]
+        Debito = CartaoDebitoSitef,
+        [AmbientValue("3"), Description("2 - CARTÃO DE CRÉDITO")]
+        Credito = CartaoCreditoSitef,
+        [AmbientValue("101"), Description("1 - CARTÃO DE DÉBITO")]
+        DebitoAuttar = CartaoDebitoAuttar,
+        [AmbientValue("112"), Description("2 - CARTÃO DE CRÉDITO")]
+        CreditoAuttar = CartaoCreditoAuttar,
+        Debito_A_Vista = 20,
+        Credito_Parcelado = 21,
+        DebitoConta = 22,
+        DebitoContaEletronico = 23,
+        FormaPagamentoAdministrativo = 24,
+        ViaAdministradora = 25
     }
 }
