@@ -16,7 +16,7 @@ Partial Public Class ClasseFuncoesGerais
 
     Public OperadorDesconto, ValidadorDesconto, NumeroInteiro, NumeroSequencia, MENSAGEM_ERRO As String
 
-    Public Function ProcuraTablitaAtendente(ByVal strConn As String, ByVal Mesa As String, ByVal Atendente As String, ByVal Loja As String, ByVal TemWEB As Boolean, ByVal AdicionaTablita As Boolean) As Boolean
+    Public Function ProcuraTablitaAtendente(ByVal strConn As String, ByVal Mesa As String, ByVal Atendente As String, ByVal Loja As String, Optional ByVal TemWEB As Boolean = False, Optional ByVal AdicionaTablita As Boolean = False) As Boolean
         ' Every early exit and the Catch leave the result False; only the confirmed path returns
         ' True.
         ProcuraTablitaAtendente = False
@@ -388,16 +388,16 @@ Partial Public Class ClasseFuncoesGerais
     Public Function NumeroContaInsert(ByVal StringConexao As String, ByVal mEsa As String, ByVal itemPeople As String, _
                                        ByVal Desconto As String, ByVal SemServico As Boolean, ByVal OperadorFechamento As String, _
                                        ByVal emConsumo As String, ByVal FormasPgto As String, ByVal Imprime As Boolean, _
-                                       ByVal ContaClose As Boolean, ByVal Rotina As String, ByVal arqINI As String, _
-                                       ByVal OperadorDesconto As String, ByVal ExpliqueDesconto As String, ByVal Operador As String, _
-                                       ByVal Codigo As String, ByVal Situacao As String, ByVal TaxaEntrega As String, _
-                                       ByVal Terminal As String, ByVal EntregarMesa As String, ByVal Estado As String, _
-                                       ByRef ECF_OK As Boolean, ByVal CupomSenhaExpandido As Boolean, _
-                                       ByVal nCentral As String, _
-                                       ByVal Cliente As String, ByVal Endereco As String, ByVal Bairro As String, _
-                                       ByVal Telefone As String, ByVal CampoLivre As String, ByVal EntregaRetiradaBalcao As Boolean, _
-                                       ByVal newEntrega As Boolean, ByVal ComBNF As Boolean, ByVal ValidadorDesconto As String,
-                                       ByVal numeroEndereco As String,
+                                       Optional ByVal ContaClose As Boolean = False, Optional ByVal Rotina As String = "", Optional ByVal arqINI As String = "", _
+                                       Optional ByVal OperadorDesconto As String = "", Optional ByVal ExpliqueDesconto As String = "", Optional ByVal Operador As String = "", _
+                                       Optional ByVal Codigo As String = "", Optional ByVal Situacao As String = "", Optional ByVal TaxaEntrega As String = "", _
+                                       Optional ByVal Terminal As String = "", Optional ByVal EntregarMesa As String = "", Optional ByVal Estado As String = "", _
+                                       Optional ByRef ECF_OK As Boolean = False, Optional ByVal CupomSenhaExpandido As Boolean = False, _
+                                       Optional ByVal nCentral As String = "", _
+                                       Optional ByVal Cliente As String = "", Optional ByVal Endereco As String = "", Optional ByVal Bairro As String = "", _
+                                       Optional ByVal Telefone As String = "", Optional ByVal CampoLivre As String = "", Optional ByVal EntregaRetiradaBalcao As Boolean = False, _
+                                       Optional ByVal newEntrega As Boolean = False, Optional ByVal ComBNF As Boolean = False, Optional ByVal ValidadorDesconto As String = "",
+                                       Optional ByVal numeroEndereco As String = "",
                                        Optional ByVal complementoEndereco As String = "",
                                        Optional ByVal SrvSemConsumacao As Decimal = 0,
                                        Optional ByVal DataHoraAgendamento As String = "",

@@ -233,9 +233,9 @@ Partial Public Class ClasseFuncoesGerais
     End Function
 
     Public Function ChecaDireitoAcesso(ByVal Formulario As String, ByVal Operador As String, _
-                                       ByVal GUID As String, ByVal Insert As String, _
-                                       ByVal Update As String, ByVal Delete As String, _
-                                       ByVal Visualiza As String) As Boolean
+                                       Optional ByVal GUID As String = "", Optional ByVal Insert As String = "0", _
+                                       Optional ByVal Update As String = "0", Optional ByVal Delete As String = "0", _
+                                       Optional ByVal Visualiza As String = "1") As Boolean
         Dim RetornoInc As String
         Dim RetornoGra As String
         Dim RetornoExc As String
@@ -297,8 +297,8 @@ Partial Public Class ClasseFuncoesGerais
 
             End If
 
-            ' Access is granted if any one flag passed as "1" matches a right that reads "True".
-            ' With no flag set to "1", the result is False. Retorno1 to Retorno4 keep the resolved
+            ' Access is granted if any one flag passed as "1" matches a right that reads "True";
+            ' a caller that names no flags asks for Visualiza. With no flag set to "1", the result is False. Retorno1 to Retorno4 keep the resolved
             ' rights for the caller.
             If Insert = "1" And Retorno1 = "True" Then
                 ValorRetorno = True

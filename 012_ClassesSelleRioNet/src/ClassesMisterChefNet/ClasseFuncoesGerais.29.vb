@@ -23,7 +23,7 @@ Partial Public Class ClasseFuncoesGerais
     ''' it returns False silently, unless ArquivoINI is the main Misterchefnet.ini, in which case it
     ''' shows a message and Exit Function also yields False.
     ''' </summary>
-    Public Function NumeroImprimeCancelamento(ByVal Conn As String, ByVal PTProducao As String, ByVal ArquivoINI As String, ByVal Mesa As String, ByVal Operador As String, ByVal dtHora As String, ByVal OpTela As String, ByVal Motivo As String, ByVal CEEntrega As Boolean, ByVal CupomCE As String) As Boolean
+    Public Function NumeroImprimeCancelamento(ByVal Conn As String, ByVal PTProducao As String, ByVal ArquivoINI As String, ByVal Mesa As String, ByVal Operador As String, ByVal dtHora As String, ByVal OpTela As String, ByVal Motivo As String, Optional ByVal CEEntrega As Boolean = False, Optional ByVal CupomCE As String = "") As Boolean
         Dim RetornoInfo As String = Nothing
         ' Cleared first so that a call failing early does not leave the previous slip's text for
         ' the caller.

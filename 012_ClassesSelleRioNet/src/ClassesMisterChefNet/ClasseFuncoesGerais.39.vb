@@ -375,7 +375,7 @@ Partial Public Class ClasseFuncoesGerais
 
     'funcoes da conta corrente
 
-    Public Function ContaCorrenteProcuraSaldo(ByVal Conn As String, ByVal Cliente As String, ByVal Loja As String, ByVal TemWEB As Boolean) As Boolean
+    Public Function ContaCorrenteProcuraSaldo(ByVal Conn As String, ByVal Cliente As String, ByVal Loja As String, Optional ByVal TemWEB As Boolean = False) As Boolean
         Dim strSQL As String
         Dim resp As Boolean = False
 

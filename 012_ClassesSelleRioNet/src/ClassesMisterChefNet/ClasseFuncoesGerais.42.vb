@@ -35,8 +35,8 @@ Partial Public Class ClasseFuncoesGerais
     ByVal CupomSenhaExpandido As Boolean, ByVal Cliente As String, ByVal Endereco As String, _
     ByVal Bairro As String, ByVal Telefone As String, ByVal Observacao As String, _
     ByVal EntregaRetiradaBalcao As Boolean, _
-    ByVal NewPedidoEntrega As Boolean, ByVal ComBNF As Boolean, ByVal CanceloECF As Boolean, _
-    ByVal numeroEndereco As String, _
+    Optional ByVal NewPedidoEntrega As Boolean = False, Optional ByVal ComBNF As Boolean = False, Optional ByVal CanceloECF As Boolean = False, _
+    Optional ByVal numeroEndereco As String = "", _
     Optional ByVal complementoEndereco As String = "", _
     Optional ByVal SrvSemConsumacao As Decimal = 0, _
     Optional ByVal srvComConsumacao As Decimal = 0, _

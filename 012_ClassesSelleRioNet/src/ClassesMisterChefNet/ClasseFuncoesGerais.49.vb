@@ -493,7 +493,7 @@ Partial Public Class ClasseFuncoesGerais
     ''' Calls Contas_Fechadas_Insert_NFD with its arguments in the order the procedure takes them.
     ''' It returns False when execution fails or an exception is shown.
     ''' </summary>
-    Public Function EntregaNotaFiscalInsert(ByVal StringConnR As String, ByVal arzMesa As String, ByVal OrdemNFD As String, ByVal SerieNFD As String, ByVal SubserieNFD As String, ByVal Web As Boolean) As Boolean
+    Public Function EntregaNotaFiscalInsert(ByVal StringConnR As String, ByVal arzMesa As String, ByVal OrdemNFD As String, ByVal SerieNFD As String, ByVal SubserieNFD As String, Optional ByVal Web As Boolean = False) As Boolean
         Dim SelectSQL As String
         Try
             SelectSQL = "Execute Contas_Fechadas_Insert_NFD "
@@ -519,7 +519,7 @@ Partial Public Class ClasseFuncoesGerais
     ''' The procedure takes ImpressoFiscal before SerieECF and ECF, which is not the order of this
     ''' method's parameters. Keep the SQL order when adding arguments.
     ''' </summary>
-    Public Function EntregaFiscalInsertCOO(ByVal StringConnR As String, ByVal Cupom As String, ByVal ECF As Boolean, ByVal ImpressoFiscal As Boolean, ByVal COO As String, ByVal SerieECF As String, ByVal NumeroECF As String, ByVal Web As Boolean, Optional ByVal NFCe As Boolean = False, Optional ByVal SAT As Boolean = False, Optional ByVal chaveCFe As String = "") As Boolean
+    Public Function EntregaFiscalInsertCOO(ByVal StringConnR As String, ByVal Cupom As String, ByVal ECF As Boolean, Optional ByVal ImpressoFiscal As Boolean = False, Optional ByVal COO As String = "", Optional ByVal SerieECF As String = "", Optional ByVal NumeroECF As String = "", Optional ByVal Web As Boolean = False, Optional ByVal NFCe As Boolean = False, Optional ByVal SAT As Boolean = False, Optional ByVal chaveCFe As String = "") As Boolean
         Dim SelectSQL As String
         Try
             SelectSQL = "Execute Entrega_Fiscal_Insert_COO "

@@ -201,7 +201,7 @@ Namespace ClassesMisterChefNet
         ''' Reads up to ten columns from the first row. Campo n goes to Retorno n, and an empty name
         ''' skips that slot.
         ''' </summary>
-        Public Function ProcuraCampos(ByVal Campo1 As String, ByVal Campo2 As String, ByVal Campo3 As String, ByVal Campo4 As String, ByVal Campo5 As String, ByVal Campo6 As String, ByVal Campo7 As String, ByVal Campo8 As String, ByVal Campo9 As String, ByVal Campo10 As String, ByVal Conexao As String, ByVal Comando As String, ByVal TemWEB As Boolean) As Boolean
+        Public Function ProcuraCampos(ByVal Campo1 As String, ByVal Campo2 As String, ByVal Campo3 As String, ByVal Campo4 As String, ByVal Campo5 As String, ByVal Campo6 As String, Optional ByVal Campo7 As String = "", Optional ByVal Campo8 As String = "", Optional ByVal Campo9 As String = "", Optional ByVal Campo10 As String = "", Optional ByVal Conexao As String = "", Optional ByVal Comando As String = "", Optional ByVal TemWEB As Boolean = False) As Boolean
 
             Dim cConn As SqlClient.SqlConnection
             Dim cComm As SqlClient.SqlCommand

@@ -36,7 +36,7 @@ Partial Public Class ClasseFuncoesGerais
     ''' before that point keep their new values. Conexao is used only when TemWEB is False.
     ''' </summary>
     Public Function ProcuraCampos20(ByVal Campo1 As String, ByVal Campo2 As String, ByVal Campo3 As String, ByVal Campo4 As String, ByVal Campo5 As String, ByVal Campo6 As String, ByVal Campo7 As String, ByVal Campo8 As String, ByVal Campo9 As String, ByVal Campo10 As String, ByVal Campo11 As String, ByVal Campo12 As String,  _
-    ByVal Campo13 As String, ByVal Campo14 As String, ByVal Campo15 As String, ByVal Campo16 As String, ByVal Campo17 As String, ByVal Campo18 As String, ByVal Campo19 As String, ByVal Campo20 As String, ByVal Conexao As String, ByVal Comando As String, ByVal TemWEB As Boolean) As Boolean
+    ByVal Campo13 As String, ByVal Campo14 As String, ByVal Campo15 As String, ByVal Campo16 As String, ByVal Campo17 As String, ByVal Campo18 As String, ByVal Campo19 As String, ByVal Campo20 As String, ByVal Conexao As String, ByVal Comando As String, Optional ByVal TemWEB As Boolean = False) As Boolean
         ' The False set here is also what the Catch path returns, because True is set only after
         ' every slot has been copied.
         ProcuraCampos20 = False

@@ -138,7 +138,7 @@ Partial Public Class ClasseFuncoesGerais
     ''' Operator "9999" skips every lookup and gets all four rights. Other operators are checked
     ''' through their profile, and then through their own rights for this screen.
     ''' </summary>
-    Public Function acessoConfirma(ByVal formulario As String, ByVal operador As String, ByVal guid As String, ByVal insert As String, ByVal update As String, ByVal delete As String, ByVal visualiza As String, Optional ByVal msgErro As Boolean = False) As Boolean
+    Public Function acessoConfirma(ByVal formulario As String, ByVal operador As String, Optional ByVal guid As String = "", Optional ByVal insert As String = "", Optional ByVal update As String = "", Optional ByVal delete As String = "", Optional ByVal visualiza As String = "", Optional ByVal msgErro As Boolean = False) As Boolean
         Dim ret As Boolean = False
         Try
             If operador = "9999" Then
@@ -275,7 +275,7 @@ Partial Public Class ClasseFuncoesGerais
         End Try
         Return resultado
     End Function
-    Public Function ItemUpdateImpressoTransferido(ByVal StringConnL As String, ByVal OrigemNumero As String, ByVal NumeroDestino As String, ByVal arzImpresso As Boolean) As Boolean
+    Public Function ItemUpdateImpressoTransferido(ByVal StringConnL As String, ByVal OrigemNumero As String, ByVal NumeroDestino As String, Optional ByVal arzImpresso As Boolean = False) As Boolean
         Dim resultado As Boolean = False
         Try
             Dim cmd As String = "Execute Item_Transferido_Impresso_Update "

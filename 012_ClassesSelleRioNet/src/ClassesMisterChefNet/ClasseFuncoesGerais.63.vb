@@ -16,7 +16,7 @@ Partial Public Class ClasseFuncoesGerais
 #Region "Geração arquivo integração catraca de acesso"
 
 
-    Public Sub GeraArquivoXmlIntegracaoCatracaAcesso(mesa As String, saidaBloqueada As Boolean, Optional mesasAgrupadas As List(Of String) = Nothing, Optional liberarCartaoCatraca As Boolean = False)
+    Public Sub GeraArquivoXmlIntegracaoCatracaAcesso(mesa As String, Optional saidaBloqueada As Boolean = False, Optional mesasAgrupadas As List(Of String) = Nothing, Optional liberarCartaoCatraca As Boolean = False)
         Try
             If Config_Perifericos_UsandoIntegracaoCatraca AndAlso FrmVenda.ToUpper.Contains("CARTÃO") AndAlso C_decCampo(mesa) > 0 Then
                 If Directory.Exists(Config_Perifericos_CaminhoArquivoIntegracaoCatraca) Then
@@ -390,7 +390,7 @@ Partial Public Class ClasseFuncoesGerais
 #Region "Historico Movimentação Estoque"
 
     Public Sub GravarHistoricoMovimentacaoEstoque(conexao As String, codigoProduto As String, quantidadeAnterior As String, quantidadeMovimentacao As String, tipoOperacao As String, descricaoTipoOperacao As String,
-                                                     numeroLoja As String, estoqueAuxiliar As Boolean, codigoEstoqueAuxiliar As String)
+                                                     numeroLoja As String, Optional estoqueAuxiliar As Boolean = False, Optional codigoEstoqueAuxiliar As String = "")
         Try
 
             Dim quantidadeAtual As String = GetQuantidadeAtualEstoque(conexao, codigoProduto, numeroLoja, estoqueAuxiliar, codigoEstoqueAuxiliar)
@@ -416,7 +416,7 @@ Partial Public Class ClasseFuncoesGerais
     End Sub
 
     Public Function GetQuantidadeAtualEstoque(conexao As String, codigoProduto As String, numeroLoja As String, _
-                                               estoqueAuxiliar As Boolean, codigoEstoqueAuxiliar As String) As String
+                                               Optional estoqueAuxiliar As Boolean = False, Optional codigoEstoqueAuxiliar As String = "") As String
         Try
             Dim strCampoRetorno As String
 

@@ -159,7 +159,7 @@ Partial Public Class ClasseFuncoesGerais
     ''' Returns False if the store UPDATE fails or anything throws. Otherwise it returns the result
     ''' of LerConfigProduto999e997, the last step.
     ''' </summary>
-    Public Function ConfiguracaoMrCHEF(ByVal CrgWeb As Boolean, Optional ByVal pSistemaAberto As Boolean = False) As Boolean
+    Public Function ConfiguracaoMrCHEF(Optional ByVal CrgWeb As Boolean = False, Optional ByVal pSistemaAberto As Boolean = False) As Boolean
 
         Dim Hardware As String = ""
         Dim ret As Boolean

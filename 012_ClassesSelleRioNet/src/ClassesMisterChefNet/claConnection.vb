@@ -230,7 +230,7 @@ Namespace ClassesMisterChefNet
         ''' given. With apelido "t" and columns A and B this gives "t.[A] ,t.[B] ". A table with no
         ''' columns leaves campos Nothing, and Substring throws.
         ''' </summary>
-        Public Function GetCampos(tabela As String, apelido As String) As String
+        Public Function GetCampos(tabela As String, Optional apelido As String = "") As String
             Dim dtCampos As DataTable
             Dim campos As String
             Dim SQL As String

@@ -495,7 +495,7 @@ Sair_Funcao:
                                    ByVal Contador As String, ByVal Motivo As String, ByVal arzHist As Boolean,
                                    ByVal Operador As String, ByVal Loja As String, ByVal dtExclusao As String,
                                    ByVal dtCaixa As String, ByVal Encerrado As Integer, ByVal UF As String,
-                                   ByVal TelaTP As String, ByVal CEHabilitado As Boolean, ByVal CECentral As Boolean,
+                                   ByVal TelaTP As String, Optional ByVal CEHabilitado As Boolean = False, Optional ByVal CECentral As Boolean = False,
                                    Optional ByVal EspecialDelete As Boolean = True, Optional ByVal ItemComplemento As Boolean = False,
                                    Optional ByVal GECF_Balcao As Boolean = False, Optional ByVal guidVendaGravar As String = Nothing,
                                    Optional ByVal NumeroSerieECF As String = "", Optional ByVal COO As String = "") As Boolean

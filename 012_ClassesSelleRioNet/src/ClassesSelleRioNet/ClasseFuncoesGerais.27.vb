@@ -16,7 +16,7 @@ Partial Public Class ClasseFuncoesGerais
 
 #Region "FUNÇÕES CLIENTES"
 
-    Public Function CupomDeliveryUpdate(ByVal StringConnR As String, ByVal Cupom As String, ByVal NumeroMesa As String, ByVal TemWEB As Boolean) As Boolean
+    Public Function CupomDeliveryUpdate(ByVal StringConnR As String, ByVal Cupom As String, ByVal NumeroMesa As String, Optional ByVal TemWEB As Boolean = False) As Boolean
         CupomDeliveryUpdate = False
         Try
             Dim sStr As String = "Execute Entrega_Muda_Mesa "

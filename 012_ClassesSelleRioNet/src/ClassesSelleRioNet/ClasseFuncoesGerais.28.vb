@@ -233,7 +233,7 @@ Namespace ClassesMisterChefNet
 
         Public Function EntregaRealizaSaida(ByVal StringConexao As String, ByVal NumeroCupom As String, _
                                             ByVal Entregador As String, ByVal AtualizarHora As Boolean, _
-                                            ByVal TempoEstimado As String, ByVal HoraSaida As String, TemWEB As Boolean) As Boolean
+                                            ByVal TempoEstimado As String, ByVal HoraSaida As String, Optional TemWEB As Boolean = False) As Boolean
             Dim Inserido As Boolean = False
 
             Try

@@ -197,7 +197,7 @@ Partial Public Class ClasseFuncoesGerais
     <Obsolete("Parâmetro OrdemNotaFiscal obsoleto. Não é mais utilizado a OS, buscar informação por EAN das vendas")>
     Function ContaCorrenteInsert(ByVal StringConexao As String, ByVal DayOp As String, ByVal DayCaixa As String, ByVal Cliente As String, ByVal Entrada As String, ByVal Saida As String, ByVal Saldo As String,
                                       ByVal Cupom As String, ByVal Caixa As String, ByVal Loja As String, ByVal ljCliente As String, ByVal Periodo As String, ByVal prePago As Boolean,
-                                      ByVal cxUnificado As String, ByVal COO As String, ByVal DayMov As String, ByVal expLive As Boolean, ByVal OrdemNotaFiscal As String, Optional ByVal GuidNfe As String = Nothing,
+                                      ByVal cxUnificado As String, Optional ByVal COO As String = "", Optional ByVal DayMov As String = "", Optional ByVal expLive As Boolean = False, Optional ByVal OrdemNotaFiscal As String = "", Optional ByVal GuidNfe As String = Nothing,
                                       Optional ByVal GuidVenda As String = Nothing, Optional ByVal entregaProgramada As Boolean = False) As Boolean
 
         Dim saldoCliente As String

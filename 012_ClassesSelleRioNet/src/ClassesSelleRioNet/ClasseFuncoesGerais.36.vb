@@ -170,11 +170,11 @@ Partial Public Class ClasseFuncoesGerais
 
     Public Function FinalizaImprimePedido(ByVal ConnR As String, ByVal mesa As String, ByVal pergunta As Boolean, ByVal StyleButton As Integer,
                                           ByVal CupomSenhaExpandido As Boolean, ByVal f3_NaoImprime As Boolean, ByVal arzTerminal As String, ByVal TelaTP As String,
-                                          ByVal TouchScreen As Boolean, ByVal arzCliente As String, ByVal arzEndereco As String, ByVal arzBairro As String,
-                                          ByVal arzTelefone As String, ByVal arzObservação As String, ByVal EntregaPrevisao As String, ByVal RetiradaBalcao As Boolean,
-                                          ByVal PedidoNovo As Boolean, ByVal Operador As String, ByVal arzLoja As String, ByVal arzRecebimento As Boolean,
-                                          ByVal imprime As Boolean, ByVal CupomBalcao As String, ByVal EntregarMesa As String, ByVal CupomEntrega As String,
-                                          ByVal NomeBalcao As String, ByVal numeroEndereco As String, ByVal SetorSelecionado As SetorTO, Optional ByVal flgFinaliza As Boolean = True, Optional ByVal TipoVenda As String = "") As Boolean
+                                          ByVal TouchScreen As Boolean, Optional ByVal arzCliente As String = "", Optional ByVal arzEndereco As String = "", Optional ByVal arzBairro As String = "",
+                                          Optional ByVal arzTelefone As String = "", Optional ByVal arzObservação As String = "", Optional ByVal EntregaPrevisao As String = "", Optional ByVal RetiradaBalcao As Boolean = False,
+                                          Optional ByVal PedidoNovo As Boolean = False, Optional ByVal Operador As String = "", Optional ByVal arzLoja As String = "", Optional ByVal arzRecebimento As Boolean = False,
+                                          Optional ByVal imprime As Boolean = False, Optional ByVal CupomBalcao As String = "", Optional ByVal EntregarMesa As String = "", Optional ByVal CupomEntrega As String = "",
+                                          Optional ByVal NomeBalcao As String = "", Optional ByVal numeroEndereco As String = "", Optional ByVal SetorSelecionado As SetorTO = Nothing, Optional ByVal flgFinaliza As Boolean = True, Optional ByVal TipoVenda As String = "") As Boolean
         Dim RSql As DataSet
 
         FinalizaImprimePedido = False

@@ -24,7 +24,7 @@ Namespace ClassesMisterChefNet
     Partial Public Class ClasseFuncoesGerais
 
 
-        Function EntregaImpressoFiscalUpdate(ByVal StringConnR As String, ByVal Cupom As String, ByVal ImpressoFiscal As Boolean, ByVal Web As Boolean) As Boolean
+        Function EntregaImpressoFiscalUpdate(ByVal StringConnR As String, ByVal Cupom As String, Optional ByVal ImpressoFiscal As Boolean = False, Optional ByVal Web As Boolean = False) As Boolean
 
             EntregaImpressoFiscalUpdate = False
 

@@ -23,12 +23,12 @@ Imports Util.Conversoes.Converters
 Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
-    Public Function GravaBancoGECF(ByVal Conexao As String, ByVal TemWEB As Boolean, ByVal NumeroCodigo As String, ByVal DayHour As String, ByVal Servidor As String, _
-        ByVal Cupom As String, ByVal strConn As String, ByVal Finalizado As Boolean, ByVal TEF As Boolean, ByVal CV As Boolean, ByVal vlrDinheiro As String, ByVal vlrCheque As String, _
-        ByVal vlrCartao As String, ByVal vlrTicket As String, ByVal vlrCV As String, ByVal vlrAssinada As String, ByVal vlrCortesia As String, ByVal vlrAcresDesc As String, _
-        ByVal Acrescimo As Boolean, ByVal vlrMesa As String, ByVal TextoGER As String, ByVal CPF As String, ByVal Cliente As String, ByVal Endereco As String, _
-        ByVal TelaTP As String, ByVal TextoROD As String, ByVal vlrCvRetorno As String, ByVal Conta As Boolean, ByVal arqTEF As String, ByVal TipoTEF As String, ByVal Vinculado As Boolean, _
-        ByVal NumeroInicio As String, ByVal NumeroFinal As String, ByVal Serial As Boolean, ByVal NomeGerencial As String, ByVal Remoto As Boolean, Optional ByVal VlrConsumacao As String = "0", _
+    Public Function GravaBancoGECF(ByVal Conexao As String, ByVal TemWEB As Boolean, ByVal NumeroCodigo As String, ByVal DayHour As String, Optional ByVal Servidor As String = "", _
+        Optional ByVal Cupom As String = "", Optional ByVal strConn As String = "", Optional ByVal Finalizado As Boolean = False, Optional ByVal TEF As Boolean = False, Optional ByVal CV As Boolean = False, Optional ByVal vlrDinheiro As String = "0", Optional ByVal vlrCheque As String = "0", _
+        Optional ByVal vlrCartao As String = "0", Optional ByVal vlrTicket As String = "0", Optional ByVal vlrCV As String = "0", Optional ByVal vlrAssinada As String = "0", Optional ByVal vlrCortesia As String = "0", Optional ByVal vlrAcresDesc As String = "0", _
+        Optional ByVal Acrescimo As Boolean = False, Optional ByVal vlrMesa As String = "0", Optional ByVal TextoGER As String = "", Optional ByVal CPF As String = "", Optional ByVal Cliente As String = "", Optional ByVal Endereco As String = "", _
+        Optional ByVal TelaTP As String = "", Optional ByVal TextoROD As String = "", Optional ByVal vlrCvRetorno As String = "0", Optional ByVal Conta As Boolean = False, Optional ByVal arqTEF As String = "", Optional ByVal TipoTEF As String = "", Optional ByVal Vinculado As Boolean = False, _
+        Optional ByVal NumeroInicio As String = "", Optional ByVal NumeroFinal As String = "", Optional ByVal Serial As Boolean = False, Optional ByVal NomeGerencial As String = "", Optional ByVal Remoto As Boolean = False, Optional ByVal VlrConsumacao As String = "0", _
         Optional ByVal vlrTaxaEntrega As String = "0", Optional ByVal valorTotalConta As String = "0", Optional ByVal Cidade As String = "", Optional ByRef nsuUsado As Integer = Nothing, _
         Optional ByVal taxaServico As Decimal = 0, Optional ByVal guidVendaGravar As String = Nothing, Optional ByVal acrescimoFracionado As Decimal = CDec(0),  _
         Optional ByVal usarPontosFidelidade As Boolean = False, Optional ByVal recebimentoIniciadoNaComanda As Boolean = False, Optional ByVal mostrarMensagemErro As Boolean = True, Optional ByVal GuidVenda As String = Nothing, _

@@ -472,7 +472,7 @@ Partial Public Class ClasseFuncoesGerais
         End Try
     End Function
 
-    Public Function CancelaProdutoCanceladoECF(ByVal arzMesa As String, ByVal StringConexao As String, ByVal WEB As Boolean) As Boolean
+    Public Function CancelaProdutoCanceladoECF(ByVal arzMesa As String, ByVal StringConexao As String, Optional ByVal WEB As Boolean = False) As Boolean
         Dim ii, Mesas As String
         Dim Rdr As DataSet
         Dim i, i2 As Integer

@@ -173,7 +173,7 @@ Partial Public Class ClasseFuncoesGerais
 
     End Function
 
-    Public Function GeraNumeroNFD(ByVal StringConnR As String, ByVal arzWEB As Boolean) As Boolean
+    Public Function GeraNumeroNFD(ByVal StringConnR As String, Optional ByVal arzWEB As Boolean = False) As Boolean
 
         Dim Saida As Boolean = False
 

@@ -316,7 +316,7 @@ Partial Public Class ClasseFuncoesGerais
 	''' through that call even though only two slots are filled. It returns True on any run without
 	''' an exception, even when the result is empty.
 	''' </summary>
-	Public Function ProcuraCampoBD(ByVal Campo1 As String, ByVal Campo2 As String, ByVal Conexao As String, ByVal Comando As String, ByVal TemWEB As Boolean) As Boolean
+	Public Function ProcuraCampoBD(ByVal Campo1 As String, Optional ByVal Campo2 As String = "", Optional ByVal Conexao As String = "", Optional ByVal Comando As String = "", Optional ByVal TemWEB As Boolean = False) As Boolean
 		Dim Retorno As Boolean = False
 		ZeraRetornos10()
 		Try

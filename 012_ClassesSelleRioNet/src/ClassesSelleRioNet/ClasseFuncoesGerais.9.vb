@@ -177,7 +177,7 @@ Partial Public Class ClasseFuncoesGerais
 
     '#############################################################################################
     'FUNCAO DELETA STATUS DO NUMERO(MESA, BALCAO, CARTAO, ENTREGA OCUPADO)
-    Public Function StatusNumeroDelete(ByVal StringConnR As String, ByVal arzNumero As String, ByVal arzTerminal As String, ByVal TelaTP As String, ByVal TemWEB As Boolean, Optional ByVal confirmarLinhasAfetadas As Boolean = False) As Boolean
+    Public Function StatusNumeroDelete(ByVal StringConnR As String, ByVal arzNumero As String, ByVal arzTerminal As String, ByVal TelaTP As String, Optional ByVal TemWEB As Boolean = False, Optional ByVal confirmarLinhasAfetadas As Boolean = False) As Boolean
         Dim CmdTP As String
         Dim Retorno As Boolean = False
         Dim StrConnAux As String

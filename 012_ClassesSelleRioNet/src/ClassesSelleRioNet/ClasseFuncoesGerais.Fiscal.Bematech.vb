@@ -21,7 +21,7 @@ Partial Public Class ClasseFuncoesGerais
                                     ByVal ValorTotal As String, ByVal ValorDinheiro As String, ByVal ValorCheque As String,
                                     ByVal ValorCartao As String, ByVal ValorTicket As String, ByVal ValorCV As String,
                                     ByVal ValorPendura As String, ByVal ValorCortesia As String, ByVal CodigoServico As String,
-                                    ByVal Cancelado As String, ByVal lancamentoManual As Boolean, ByVal ccf As String) As Boolean
+                                    Optional ByVal Cancelado As String = "", Optional ByVal lancamentoManual As Boolean = False, Optional ByVal ccf As String = "") As Boolean
         ' One dataset is reused for both item queries, so each query is preceded by ZeraConsulta.
         Dim tBancoEcf As DataSet
         Dim sSql As String

@@ -118,7 +118,7 @@ Public Class ClasseTEF
         End Try
     End Sub
 
-    Public Function Confirma_TEF(ByRef Gerencial As Boolean, ByVal TipoTEF As String, ByVal TipoTransacao As String, ByVal NSU As String) As Boolean
+    Public Function Confirma_TEF(ByRef Gerencial As Boolean, ByVal TipoTEF As String, Optional ByVal TipoTransacao As String = "", Optional ByVal NSU As String = "") As Boolean
         Confirma_TEF = False
         ' Variavel para Comando de confirmação para GP (Goodcard)Confirma
         Dim REQCNF As String
@@ -582,7 +582,7 @@ FINAL:
     Public Function Texto_TEF() As String
     End Function
 
-    Public Function Nao_Confirma_TEF(ByVal TipoTEF As String, ByVal TipoTransacao As String, ByVal NSU As String) As Boolean
+    Public Function Nao_Confirma_TEF(ByVal TipoTEF As String, Optional ByVal TipoTransacao As String = "", Optional ByVal NSU As String = "") As Boolean
         Nao_Confirma_TEF = False
         ' Variavel para Comando de confirmação para GP (Goodcard)Confirma
         Dim Rede As String
