@@ -15,6 +15,9 @@ namespace Classes.Tests
         public readonly string Pasta = Path.Combine(Path.GetTempPath(), "classes" + Guid.NewGuid().ToString("N"));
         readonly System.Net.HttpListener servico;
 
+        [System.Runtime.InteropServices.DllImport("libc")]
+        static extern int symlink(string alvo, string link);
+
         public Ambiente()
         {
             foreach (string banco in new[] { "CLASSESCENTRAL", "CLASSESLOJA" })
@@ -23,8 +26,15 @@ namespace Classes.Tests
                 Sql(banco, "CREATE TABLE [Unidades] ([id] int IDENTITY(1,1) NOT NULL, [Código Loja] int NULL, [descricao] varchar(255) NULL, [unidade] varchar(100) NULL, CONSTRAINT [PK_Unidades] PRIMARY KEY ([id]))");
                 Sql(banco, "CREATE TABLE [Estoque] ([Código Produto] float NULL, [Nome Produto] varchar(100) NULL, [Loja] int NULL)");
             }
-            foreach (string pasta in new[] { "C:/Ms/SelleRioNet", "C:/Ms/MisterChefNet", "C:/ms/SelleRioNet" })
+            // as start lays run/ out: one folder per product, a link for each other spelling the code
+            // uses (the core library makes misterchefnet.ini itself when it is missing)
+            foreach (string pasta in new[] { "C:/Ms/SelleRioNet", "C:/Ms/MisterChefNet" })
                 Directory.CreateDirectory(Path.Combine(Pasta, pasta));
+            symlink("C:", Path.Combine(Pasta, "c:"));
+            symlink("Ms", Path.Combine(Pasta, "C:/ms"));
+            foreach (string nome in new[] { "Misterchefnet", "misterchefnet" }) symlink("MisterChefNet", Path.Combine(Pasta, "C:/Ms/" + nome));
+            symlink("SelleRioNet", Path.Combine(Pasta, "C:/Ms/sellerionet"));
+            symlink("Misterchefnet.ini", Path.Combine(Pasta, "C:/Ms/MisterChefNet/misterchefnet.ini"));
             File.WriteAllText(Path.Combine(Pasta, "C:/Ms/SelleRioNet/AtualizaCardapio.ini"),
                 "[Rede]\r\nServidor=localhost\r\nInstancia=\r\nUsuario=sa\r\nBanco=CLASSESLOJA\r\n[Rede Local]\r\nServidor=localhost\r\nInstancia=\r\nUsuario=sa\r\n[Rede MDB]\r\nInstancia=\r\n[Dados do Cliente]\r\nLoja=1\r\n");
             Environment.CurrentDirectory = Pasta;
@@ -45,6 +55,8 @@ namespace Classes.Tests
         public void Dispose()
         {
             servico.Stop();
+            Environment.CurrentDirectory = Path.GetTempPath();
+            Directory.Delete(Pasta, true);
         }
     }
 
