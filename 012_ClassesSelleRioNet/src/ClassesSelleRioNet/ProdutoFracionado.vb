@@ -6,21 +6,23 @@ Namespace ClassesMisterChefNet
 Public Class ProdutoFracionado
 
     Public Property MaiorPreco As Decimal
-    Public Property CodigoProduto As String
-    Public Property NomeProduto As String
-    Public Property Quantidade As Decimal
+    Public Property Codigo As String
+    Public Property Nome As String
+    Public Property Qtde As Decimal
     Public Property Preco As Decimal
     Public Property Observacao As String
     Public Property PrecoOriginal As Decimal
     Public Property ContadorInteiro As Integer
     Public Property AcrescimoFracionado As Decimal
+    ''' <summary>The part's price as the sale list shows it (quantity x price, with the rounding rest on the dearest part).</summary>
+    Public Property PrecoCalculado As String
 
     Public Sub New(ByVal maiorPreco As Decimal, ByVal codigoProduto As Object, ByVal nomeProduto As Object, ByVal quantidade As Object,
                    ByVal preco As Object, ByVal observacao As Object, ByVal precoOriginal As Object, ByVal contadorInteiro As Object)
         Me.MaiorPreco = maiorPreco
-        Me.CodigoProduto = codigoProduto.ToString
-        Me.NomeProduto = nomeProduto.ToString
-        Me.Quantidade = Util.Conversoes.Converters.C_decCampo(quantidade)
+        Me.Codigo = codigoProduto.ToString
+        Me.Nome = nomeProduto.ToString
+        Me.Qtde = Util.Conversoes.Converters.C_decCampo(quantidade)
         Me.Preco = Util.Conversoes.Converters.C_decCampo(preco)
         Me.Observacao = observacao.ToString
         Me.PrecoOriginal = Util.Conversoes.Converters.C_decCampo(precoOriginal)
@@ -28,14 +30,14 @@ Public Class ProdutoFracionado
     End Sub
 
     ''' <summary>
-    ''' Each part gets Quantidade x (maiorPreco - Preço), in cents; the last part takes the rounding
+    ''' Each part gets Qtde x (maiorPreco - Preço), in cents; the last part takes the rounding
     ''' rest, so the parts together cost their total quantity at maiorPreco.
     ''' </summary>
     Public Shared Sub CalcularSobraFracionado(ByVal lista As List(Of ProdutoFracionado), ByVal maiorPreco As Decimal)
         If lista.Count = 0 Then Exit Sub
-        Dim sobra As Decimal = Math.Round(lista.Sum(Function(p) p.Quantidade * (maiorPreco - p.Preco)), 2)
+        Dim sobra As Decimal = Math.Round(lista.Sum(Function(p) p.Qtde * (maiorPreco - p.Preco)), 2)
         For Each p As ProdutoFracionado In lista
-            p.AcrescimoFracionado = Math.Round(p.Quantidade * (maiorPreco - p.Preco), 2)
+            p.AcrescimoFracionado = Math.Round(p.Qtde * (maiorPreco - p.Preco), 2)
             sobra -= p.AcrescimoFracionado
         Next
         lista(lista.Count - 1).AcrescimoFracionado += sobra

@@ -77,6 +77,9 @@ Namespace ClassesMisterChefNet.Configuracoes
         ''' </summary>
         Public Shared PathMisterChefCadastrosCompartilhados As String = "\\" & ConsultaNomePC() & "\Cadastros\"
         Public Shared PathMisterChefCadastrosCompartilhadosMs As String = "\\" & ConsultaNomePC() & "\CadastrosMs\"
+        ' the same shared folders under the program's other brand name
+        Public Shared PathSelleRioCadastrosCompartilhados As String = PathMisterChefCadastrosCompartilhados
+        Public Shared PathSelleRioCadastrosCompartilhadosMs As String = PathMisterChefCadastrosCompartilhadosMs
         Public Const PathMisterChefUteis = "c:\ms\misterchefnet\Uteis\"
         Public Const PathMisterChefTerminais = "c:\ms\misterchefnet\Uteis\Terminais\"
         ''' <summary>

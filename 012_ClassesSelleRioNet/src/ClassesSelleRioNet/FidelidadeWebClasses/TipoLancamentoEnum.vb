@@ -9,5 +9,10 @@ Public Enum TipoLancamentoEnum
     Expirado = 4
     Cancelado = 5
     AjusteResgate = 6
+    ' the queued entries under the names the sale screens give them
+    EstornarPonto = Estorno
+    Controle_Estornar_Ponto = Estorno
+    CupomEstornar = Estorno
+    CancelarPontos = Cancelado
 End Enum
 End Namespace

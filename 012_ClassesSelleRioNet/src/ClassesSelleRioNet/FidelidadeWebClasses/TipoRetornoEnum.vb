@@ -26,5 +26,23 @@ Public Enum TipoRetornoEnum
     EstornarLancamento_Falha_NaoPossuiPontosLancados = 20
     AtualizarDadosLoja_Sucesso = 21
     AtualizarDadosLoja_FalhaNaGravacao = 22
+    ' the reversal outcomes under the names the sale screens test them by
+    EstornoPontoComSucesso = EstornarLancamento_Sucesso
+    Estorno_Pontos_Realizado_Com_Sucesso = EstornarLancamento_Sucesso
+    ProcessadoSucesso = EstornarLancamento_Sucesso
+    PontosEstornado = EstornarLancamento_Sucesso
+    ResgatarPontoFalha_PontosResgatadas = EstornarLancamento_Falha_PontosJaResgatado
+    Estorno_Pontos_Pontos_Ja_Utilizado = EstornarLancamento_Falha_PontosJaResgatado
+    PontosResgatados = EstornarLancamento_Falha_PontosJaResgatado
+    PontoResgatado = EstornarLancamento_Falha_PontosJaResgatado
+    ResgatarPontoFalha_PontosVencidos = EstornarLancamento_Falha_PontosVencidos
+    Estorno_Pontos_Pontos_Vencido = EstornarLancamento_Falha_PontosVencidos
+    PontosVencidos = EstornarLancamento_Falha_PontosVencidos
+    PontoVencido = EstornarLancamento_Falha_PontosVencidos
+    ' the service could not be reached: the reversal goes to the resend queue
+    ResgatarPontoFalha_VendaMigradaFilaEnvio = 23
+    Estorno_Pontos_Enviado_Para_Fila_Envio = 23
+    EnviarParaFilaReenvio = 23
+    ErroFalhaAoEnviar = 23
 End Enum
 End Namespace
