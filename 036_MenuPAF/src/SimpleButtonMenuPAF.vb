@@ -1,4 +1,4 @@
-Partial Class SimpleButtonMenuPAF
+Partial Public Class SimpleButtonMenuPAF
 
     Dim objTaldaVia As TaldaviaMenuFiscal
 

@@ -7,7 +7,7 @@ Public Class TaldaviaMenuFiscal
     ''' it.
     ''' </summary>
     Public Function AddMenuPaf(bar As DevExpress.XtraBars.Bar, barManager As DevExpress.XtraBars.BarManager, _
-                               imageIndex As Integer, Optional indexPosition As Integer = -1) As DevExpress.XtraBars.BarSubItem
+                               Optional imageIndex As Integer = 0, Optional indexPosition As Integer = -1) As DevExpress.XtraBars.BarSubItem
 
         ' The host manager gets this control's items first, because the link added below to the
         ' host bar refers to cboMenuPaf.

@@ -25,6 +25,10 @@ namespace DevExpress.XtraBars
         public AppearanceObject Hovered { get; } = new AppearanceObject();
         public AppearanceObject Pressed { get; } = new AppearanceObject();
         public AppearanceObject Disabled { get; } = new AppearanceObject();
+        public void SetFont(System.Drawing.Font font)
+        {
+            foreach (var a in new[] { Normal, Hovered, Pressed, Disabled }) { a.Font = font; a.Options.UseFont = true; }
+        }
     }
 
     public class MenuAppearance
@@ -79,6 +83,14 @@ namespace DevExpress.XtraBars
         public BarItem Item { get; }
     }
 
+    // A menu's links; assigning another menu's links shows the same items in this one.
+    public class BarItemLinkCollection : DxCollection<BarItemLink>
+    {
+        internal Action Cleared;
+        protected override void ClearItems() { base.ClearItems(); Cleared?.Invoke(); }
+        public void Assign(BarItemLinkCollection links) { Clear(); foreach (var l in links.ToList()) Add(new BarItemLink(l.Item)); }
+    }
+
     public class ItemClickEventArgs : EventArgs
     {
         public ItemClickEventArgs(BarItem item, BarItemLink link) { Item = item; Link = link; }
@@ -120,9 +132,14 @@ namespace DevExpress.XtraBars
         public BarItemEventFireMode ItemClickFireMode { get; set; }
         public DevExpress.XtraEditors.Controls.BorderStyles Border { get; set; }
         public Shortcut ShortCut { get => (Shortcut)(shortcut?.Key ?? Keys.None); set => ItemShortcut = new BarShortcut((Keys)value); }
-        public event ItemClickEventHandler ItemClick;
+        public event ItemClickEventHandler ItemClick, ItemPress;
 
-        public void PerformClick() => ItemClick?.Invoke(this, new ItemClickEventArgs(this, new BarItemLink(this)));
+        public void PerformClick()
+        {
+            var e = new ItemClickEventArgs(this, new BarItemLink(this));
+            ItemPress?.Invoke(this, e);
+            ItemClick?.Invoke(this, e);
+        }
 
         internal virtual ToolStripMenuItem NewMenu(bool inMenu)
         {
@@ -163,6 +180,9 @@ namespace DevExpress.XtraBars
 
     public class BarButtonItem : BarItem { }
 
+    // An editor in a bar; in a menu it shows as its caption.
+    public class BarEditItem : BarItem { public DevExpress.XtraEditors.Repository.RepositoryItem Edit { get; set; } }
+
     public class BarStaticItem : BarItem
     {
         public StringAlignment TextAlignment { get; set; }
@@ -175,7 +195,13 @@ namespace DevExpress.XtraBars
     // A popup menu shown under the control it is set on (BarManager.SetPopupContextMenu) or where ShowPopup says.
     public class PopupMenu : Component, ISupportInitialize
     {
-        public PopupMenu() { LinksPersistInfo.Added = l => l.AddTo(Menu.Items, true); }
+        public PopupMenu()
+        {
+            LinksPersistInfo.Added = l => l.AddTo(Menu.Items, true);
+            ItemLinks.Added = l => new LinkPersistInfo(l.Item).AddTo(Menu.Items, true);
+            ItemLinks.Cleared = () => Menu.Items.Clear();
+        }
+        public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection();
         public PopupMenu(IContainer container) : this() { container.Add(this); }
         internal readonly ContextMenuStrip Menu = new ContextMenuStrip();
         public BarManager Manager { get; set; }
@@ -205,8 +231,9 @@ namespace DevExpress.XtraBars
     {
         public BarSubItem()
         {
-            LinksPersistInfo.Added = l => { foreach (var m in Menus) l.AddTo(m.DropDownItems, true); };
+            LinksPersistInfo.Added = l => { foreach (var m in Menus) l.AddTo(m.DropDownItems, true); if (l.Visible) ItemLinks.Add(new BarItemLink(l.Item)); };
         }
+        public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection();
         public DxCollection<LinkPersistInfo> LinksPersistInfo { get; } = new DxCollection<LinkPersistInfo>();
         public MenuAppearance MenuAppearance { get; } = new MenuAppearance();
         public string MenuCaption { get; set; } = "";
@@ -230,6 +257,7 @@ namespace DevExpress.XtraBars
             BarAppearance.Normal.Changed += (s, e) => BarAppearance.Normal.ApplyTo(Strip);
         }
         public string BarName { get; set; } = "";
+        public bool Visible { get => Strip.Visible; set => Strip.Visible = value; }
         public string Text { get => Strip.Text; set => Strip.Text = value; }
         public BarDockStyle DockStyle { get; set; } = BarDockStyle.Top;
         public BarCanDockStyle CanDockStyle { get; set; } = BarCanDockStyle.All;
@@ -258,6 +286,8 @@ namespace DevExpress.XtraBars
         public DxCollection<BarDockControl> DockControls { get; } = new DxCollection<BarDockControl>();
         public object LargeImages { get; set; }
         public int MaxItemId { get; set; }
+        // Items and links are put in place as they are added, so nothing waits for this.
+        public void ForceInitialize() { }
         public bool AllowShowToolbarsPopup { get; set; } = true;
         public System.Drawing.Font DockWindowTabFont { get; set; }
         public bool ShowCloseButton { get; set; }
