@@ -53,6 +53,19 @@ Public Class BematechTests
     End Sub
 
     <Fact>
+    Public Sub J063_4_DescontoNoTotalBaixaOGrandeTotal()
+        Dim antes As Long() = Memoria()
+        Executa(Function() ecf.BematechAbreCupomECF("", "SP", "BE091010100011234567", "", False, False, False))
+        Executa(Function() ecf.BematechImprimeItemECF("000123", "REFRIGERANTE LATA", "1800", "I", "2", "2", "4,50", "$", "0", False, "UN", False, "SP", "BE091010100011234567", False, False))
+        ' arzAD False: "D", a discount of 1,00 on the receipt's total
+        Executa(Function() ecf.BematechTotalizaECF("1,00", False, False, False))
+        Executa(Function() ecf.BematechFormaPagamentoECF("Dinheiro", "8,00"))
+        Executa(Function() ecf.BematechFechaCupomECF(""))
+        Assert.Equal(antes(9) + 800, Memoria()(9))
+        Assert.Contains("IniciaFechamento|D|$|1,00", Impresso())
+    End Sub
+
+    <Fact>
     Public Sub J063_9_Sangria()
         Dim antes As Long() = Memoria()
         Executa(Function() ecf.BematechImprimeSangriaECF("50,00", "Retirada do caixa"))
