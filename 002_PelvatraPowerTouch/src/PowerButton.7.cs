@@ -39,6 +39,7 @@ namespace Pelvatra.PowerTouch
 			Office2003Style = 1,
 			DefaultStyle = 0,
 			asdDefault = DefaultStyle,
+			Default = DefaultStyle,
 			ApplicationAppearance = DefaultStyle,
 			asSimpleButton = DefaultStyle,
 			Clear = 2, Filled = 3, Gradient = 4, Paint = 5, asdExtraSmall = 6, asdFlatCorporateStyle = 7,
