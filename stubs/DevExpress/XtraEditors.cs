@@ -25,7 +25,7 @@ namespace DevExpress.XtraEditors
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
     }
 
-    public class PanelControl : Panel, ISupportInitialize
+    public class PanelControl : XtraPanel, ISupportInitialize
     {
         BorderStyles border = BorderStyles.Default;
         public PanelControl()
