@@ -565,7 +565,7 @@ Public Class ClsEntregaProgramada
                 End If
 
                 If ComCLS.CaixaInsertPagamento(ConexaoDadosLocal, ConexaoDados, ComCLS.FrmVenda, Now, valorLiquido, formaPagamento, nrPedido, Now.ToString, , valorLiquido, Config.CupomPeople, , , , , mesa,
-                                               comCartao, comTicket, , , , , , cooUsado,,,,,, ModuloClienteLoja, , ComCLS.NumeroBNF, ComCLS.SerieBNF, ComCLS.SubserieBNF, False, False, Config.Config_Data_Movimento_ECF, ClassesDraveDex.Configuracoes.Config.ConfigUsuarioNome, Vendido_HoraSaida:=False, Vendido_Excluir:=False, GuidVenda:=auxGuidStr, GUIDNFe:=auxGuid.ToString) Then
+                                               comCartao, comTicket, , , , , , cooUsado,,,,,, ModuloClienteLoja, , ComCLS.NumeroBNF, ComCLS.SerieBNF, ComCLS.SubserieBNF, False, False, Config.Config_Data_Movimento_ECF, ClassesDraveDex.Configuracoes.Config.ConfigUsuarioNome, GuidVenda:=auxGuidStr, GUIDNFe:=auxGuid.ToString) Then
                     marcarCaixaLocal(nrPedido, True)
                 End If
             End If

@@ -28,7 +28,7 @@ Partial Public Class FRM_Cadastro_Contador
             sSQL = "Execute Contadores_Update_Registro "
 
             sSQL = sSQL & " " & crtData(Now)
-            sSQL = sSQL & "," & crtTexto(Configuracoes.ConfigUsuarioNome)
+            sSQL = sSQL & "," & crtTexto(Configuracoes.Config.ConfigUsuarioNome)
             sSQL = sSQL & "," & crtTexto(txtCRCOriginal.Text)
             sSQL = sSQL & "," & crtTexto(txtCRC.Text)
             sSQL = sSQL & "," & crtTexto(txtNomeContador.Text)
@@ -52,7 +52,7 @@ Partial Public Class FRM_Cadastro_Contador
 
 
             'Insere um novo log de alteração se algo for modificado
-            If InserirAtualizaRegistro(Configuracoes.ConexaoDados, sSQL, Configuracoes.TemWEB) Then
+            If InserirAtualizaRegistro(Configuracoes.Config.ConexaoDados, sSQL, Configuracoes.Config.TemWEB) Then
                 UpdateRegistro = True
             Else
                 UpdateRegistro = False
@@ -61,8 +61,8 @@ Partial Public Class FRM_Cadastro_Contador
 
             'Atualiza o CRC do contador também no cadastro de lojas
             If Trim(txtCRC.Text) <> Trim(txtCRCOriginal.Text) Then
-                If Not InserirAtualizaRegistro(Configuracoes.ConexaoDados, "UPDATE [Lojas] SET [CRC_Contador] = " & crtTexto(txtCRC.Text) & " WHERE [CRC_Contador] = " & crtTexto(txtCRCOriginal.Text), Configuracoes.TemWEB) Then
-                    MsgBox("Erro ao atualizar o CRC do contabilista no cadastro de lojas !", MsgBoxStyle.Critical, Configuracoes.paf_nome)
+                If Not InserirAtualizaRegistro(Configuracoes.Config.ConexaoDados, "UPDATE [Lojas] SET [CRC_Contador] = " & crtTexto(txtCRC.Text) & " WHERE [CRC_Contador] = " & crtTexto(txtCRCOriginal.Text), Configuracoes.Config.TemWEB) Then
+                    MsgBox("Erro ao atualizar o CRC do contabilista no cadastro de lojas !", MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
 
                 End If
             End If
@@ -104,7 +104,7 @@ Partial Public Class FRM_Cadastro_Contador
                 sSQL = "Execute Contadores_Seleciona_Registro " & crtTexto(Codigo)
             End If
 
-            Registro = ComCLS.RetornaDataSet(ConexaoFuncoesDados, sSQL, Configuracoes.TemWEB, True)
+            Registro = ComCLS.RetornaDataSet(ConexaoFuncoesDados, sSQL, Configuracoes.Config.TemWEB, True)
 
             Dim I As Integer
 
@@ -259,14 +259,14 @@ Partial Public Class FRM_Cadastro_Contador
                     'Faz uma pergunta se deseja inserir mais itens
                     System.Windows.Forms.Application.DoEvents()
 
-                    If MontaMsgBox("Deseja cadastrar mais fichas?", 4, Configuracoes.paf_nome) = vbYes Then
+                    If MontaMsgBox("Deseja cadastrar mais fichas?", 4, Configuracoes.Config.paf_nome) = vbYes Then
 
                         'Se a resposta for sim, limpa os campos e estoura as variaveis
                         LimpaCampos()
 
 
                         'Se nao tem web, preenche o grid
-                        If Configuracoes.TemWEB = False Then
+                        If Configuracoes.Config.TemWEB = False Then
                             ModoCarregamentoGrade()
                         Else
                             GridControl2.DataSource = Nothing
@@ -353,10 +353,10 @@ Partial Public Class FRM_Cadastro_Contador
         Try
 
             If txtCRC.Text = "" Then
-                MontaMsgBox("Selecione algum registro!", 2, Configuracoes.paf_nome)
+                MontaMsgBox("Selecione algum registro!", 2, Configuracoes.Config.paf_nome)
                 Exit Function
             ElseIf Not Gravar Then
-                MontaMsgBox("Acesso negado!", 3, Configuracoes.paf_nome)
+                MontaMsgBox("Acesso negado!", 3, Configuracoes.Config.paf_nome)
                 Exit Function
             End If
 
@@ -367,7 +367,7 @@ Partial Public Class FRM_Cadastro_Contador
                 Exit Function
             End If
 
-            If MontaMsgBox("Gravar esta ficha?", 4, Configuracoes.paf_nome) = vbNo Then
+            If MontaMsgBox("Gravar esta ficha?", 4, Configuracoes.Config.paf_nome) = vbNo Then
                 BotaoGravar = False
                 Exit Function
             End If
@@ -380,7 +380,7 @@ Partial Public Class FRM_Cadastro_Contador
 
             ' Offline mode reloads the record and the grid. The web path only clears the form and
             ' the grid.
-            If Not Configuracoes.TemWEB Then
+            If Not Configuracoes.Config.TemWEB Then
                 'Update Normal
                 'Recarrega o registro
 
@@ -417,16 +417,16 @@ Partial Public Class FRM_Cadastro_Contador
             If txtCRC.Text = "" Then
                 'Se o código estiver vazio, então não tem registro
                 'Logo sai da função
-                MontaMsgBox("Nenhum registro selecionado!", 2, Configuracoes.paf_nome)
+                MontaMsgBox("Nenhum registro selecionado!", 2, Configuracoes.Config.paf_nome)
                 Exit Function
             ElseIf Not Excluir Then
                 'Se nao tiver acesso, então sai da função
-                MontaMsgBox("Acesso negado!", 3, Configuracoes.paf_nome)
+                MontaMsgBox("Acesso negado!", 3, Configuracoes.Config.paf_nome)
                 Exit Function
             End If
 
             ' Answering No leaves the record untouched.
-            If MontaMsgBox("Deseja excluir o Contador: " & txtNomeContador.Text & "?", 5, Configuracoes.paf_nome) = vbNo Then
+            If MontaMsgBox("Deseja excluir o Contador: " & txtNomeContador.Text & "?", 5, Configuracoes.Config.paf_nome) = vbNo Then
                 'Se a resposta for não, então apenas sai da função
                 BotaoExcluir = False
                 Exit Function
@@ -437,7 +437,7 @@ Partial Public Class FRM_Cadastro_Contador
 
             sSQL = "Execute Contadores_Delete_Registro " & crtNumero(txtCRC.Text)
 
-            If Not InserirAtualizaRegistro(ConexaoFuncoesDados, sSQL, Configuracoes.TemWEB) Then
+            If Not InserirAtualizaRegistro(ConexaoFuncoesDados, sSQL, Configuracoes.Config.TemWEB) Then
                 'Se o delete falhar, sai da função
                 BotaoExcluir = False
                 Exit Function
@@ -445,7 +445,7 @@ Partial Public Class FRM_Cadastro_Contador
 
             ' Offline mode reloads the grid and loads the record now at the same position, or
             ' clears the form if the grid is empty.
-            If Not Configuracoes.TemWEB Then
+            If Not Configuracoes.Config.TemWEB Then
 
                 'Update Normal
                 'Recarrega o registro
@@ -517,10 +517,10 @@ Partial Public Class FRM_Cadastro_Contador
     ''' </summary>
     Private Sub PreencheUFCidadeDefault()
         'Função que preenche o combo estado de acordo como o proprio estado
-        cbEstado.SelectedIndex = cbEstado.FindStringExact(Configuracoes.ConfigEstado)
+        cbEstado.SelectedIndex = cbEstado.FindStringExact(Configuracoes.Config.ConfigEstado)
 
         'Função que preenche o combo cidade de acordo como o proprio estado
-        cbCidade.SelectedIndex = cbCidade.FindStringExact(Configuracoes.ConfigCidade)
+        cbCidade.SelectedIndex = cbCidade.FindStringExact(Configuracoes.Config.ConfigCidade)
 
     End Sub
 
@@ -534,12 +534,12 @@ Partial Public Class FRM_Cadastro_Contador
 
             If VariavelGravacao = False Then
 
-                If MontaMsgBox("Deseja encerrar a tela?", 4, Configuracoes.paf_nome) = vbYes Then
+                If MontaMsgBox("Deseja encerrar a tela?", 4, Configuracoes.Config.paf_nome) = vbYes Then
                     Me.Close()
                 End If
 
             Else
-                MontaMsgBox("Conclua ou cancele a inclusão do novo item antes de encerrar a tela!", 2, Configuracoes.paf_nome)
+                MontaMsgBox("Conclua ou cancele a inclusão do novo item antes de encerrar a tela!", 2, Configuracoes.Config.paf_nome)
             End If
 
         Catch ex As Exception
@@ -562,11 +562,11 @@ Partial Public Class FRM_Cadastro_Contador
         Try
 
             If txtBuscaRapida.Text = "" Then
-                MsgBox("Use algum critério!", MsgBoxStyle.Exclamation, Configuracoes.paf_nome)
+                MsgBox("Use algum critério!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
                 txtBuscaRapida.Focus()
                 Exit Sub
-            ElseIf Configuracoes.TemWEB And txtBuscaRapida.Text.Length < 2 Then
-                MsgBox("Só serão aceitos igual ou acima de 2 caracteres!", MsgBoxStyle.Exclamation, Configuracoes.paf_nome)
+            ElseIf Configuracoes.Config.TemWEB And txtBuscaRapida.Text.Length < 2 Then
+                MsgBox("Só serão aceitos igual ou acima de 2 caracteres!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
                 txtBuscaRapida.Focus()
                 Exit Sub
             End If
@@ -596,13 +596,13 @@ Partial Public Class FRM_Cadastro_Contador
 
             End Select
 
-            If Not CarregaGridTotalLocal(Configuracoes.ConexaoDados, GridControl2, sSQL, Configuracoes.TemWEB) Then
-                MontaMsgBox("Erro ao carregar os dados da lista!", 2, Configuracoes.paf_nome)
+            If Not CarregaGridTotalLocal(Configuracoes.Config.ConexaoDados, GridControl2, sSQL, Configuracoes.Config.TemWEB) Then
+                MontaMsgBox("Erro ao carregar os dados da lista!", 2, Configuracoes.Config.paf_nome)
                 Exit Sub
             End If
 
             If GridView2.RowCount = 0 Then
-                MontaMsgBox("Nenhum registro encontrado!", 1, Configuracoes.paf_nome)
+                MontaMsgBox("Nenhum registro encontrado!", 1, Configuracoes.Config.paf_nome)
                 txtBuscaRapida.Focus()
                 Exit Sub
             End If

@@ -141,7 +141,7 @@ Partial Public Class FRM_Relatorio_Giro_Mesas
             ' The filter can be empty only when the multi-store path found no ticked store.
             If SelecaoLojasC = "" Then
 
-                Call MontaMsgBox("Escolha alguma loja !", 2, Configuracoes.paf_nome)
+                Call MontaMsgBox("Escolha alguma loja !", 2, Configuracoes.Config.paf_nome)
                 GridControlLojas.Focus()
 
                 Exit Function
@@ -215,9 +215,9 @@ Partial Public Class FRM_Relatorio_Giro_Mesas
 
             ' On failure the method exits early, but Finally still hides the wait label and
             ' restores the cursor.
-            If CarregaGridTotalLocal(Configuracoes.ConexaoDados, GridControl2, SQL, Configuracoes.TemWEB) = False Then
+            If CarregaGridTotalLocal(Configuracoes.Config.ConexaoDados, GridControl2, SQL, Configuracoes.Config.TemWEB) = False Then
 
-                Call MontaMsgBox("Erro ao carregar grade !", 2, Configuracoes.paf_nome)
+                Call MontaMsgBox("Erro ao carregar grade !", 2, Configuracoes.Config.paf_nome)
 
 
                 Exit Function
@@ -230,7 +230,7 @@ Partial Public Class FRM_Relatorio_Giro_Mesas
             ' An empty result still returns True; the user only gets a message.
             If GridView1.DataRowCount = 0 Then
 
-                Call MontaMsgBox("Nenhum registro encontrado !", 1, Configuracoes.paf_nome)
+                Call MontaMsgBox("Nenhum registro encontrado !", 1, Configuracoes.Config.paf_nome)
                 Call LimpaeFoco(txtDataInicio, False)
 
             End If
@@ -307,7 +307,7 @@ Partial Public Class FRM_Relatorio_Giro_Mesas
             ' Printing and every export refuse to run on an empty grid.
             If GridView1.DataRowCount = 0 Then
 
-                Call MontaMsgBox("Lista sem dados !", 1, Configuracoes.paf_nome)
+                Call MontaMsgBox("Lista sem dados !", 1, Configuracoes.Config.paf_nome)
 
                 Exit Function
 
@@ -603,7 +603,7 @@ Partial Public Class FRM_Relatorio_Giro_Mesas
 
             If GridView1.DataRowCount = 0 Then
 
-                Call MontaMsgBox("Lista sem dados !", 1, Configuracoes.paf_nome)
+                Call MontaMsgBox("Lista sem dados !", 1, Configuracoes.Config.paf_nome)
 
                 Exit Sub
 
@@ -625,7 +625,7 @@ Partial Public Class FRM_Relatorio_Giro_Mesas
 
             If GridView1.DataRowCount = 0 Then
 
-                Call MontaMsgBox("Lista sem dados !", 1, Configuracoes.paf_nome)
+                Call MontaMsgBox("Lista sem dados !", 1, Configuracoes.Config.paf_nome)
 
                 Exit Sub
 
@@ -646,7 +646,7 @@ Partial Public Class FRM_Relatorio_Giro_Mesas
 
             If GridView1.DataRowCount = 0 Then
 
-                Call MontaMsgBox("Lista sem dados !", 1, Configuracoes.paf_nome)
+                Call MontaMsgBox("Lista sem dados !", 1, Configuracoes.Config.paf_nome)
 
                 Exit Sub
 

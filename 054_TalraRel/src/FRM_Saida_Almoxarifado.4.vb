@@ -43,7 +43,7 @@ Partial Public Class FRM_Saida_Almoxarifado
                     sql_insert = "UPDATE Estoque SET [Quantidade Estoque] = [Quantidade Estoque] - " & crtNumero(GridView2.GetRowCellDisplayText(i, "Quantidade Saída")) & " WHERE [Código Produto] = " & crtNumero(GridView2.GetRowCellDisplayText(i, "Código Produto")) & " AND [Loja] = " & ConfigLoja
 
                     If Not ClasseFuncoesGerais.InserirAtualizaRegistro(ConexaoFuncoesDados, sql_insert, Config.TemWEB) Then
-                        MontaMsgBox("Erro ao efetuar baixa do estoque do produto !", , Config.paf_nome)
+                        MontaMsgBox("Erro ao efetuar baixa do estoque do produto !", 2, Config.paf_nome)
                         Exit Function
                     End If
 
@@ -99,7 +99,7 @@ Partial Public Class FRM_Saida_Almoxarifado
                                 sql_insert = "UPDATE Estoque SET [Quantidade Estoque] = [Quantidade Estoque] - " & crtNumero(ds_Composto.Tables(0).Rows(j)("Quantidade")) & " WHERE [Código Produto] = " & crtNumero(ds_Composto.Tables(0).Rows(j)("Código Produto")) & " AND [Loja] = " & ConfigLoja
 
                                 If Not ClasseFuncoesGerais.InserirAtualizaRegistro(ConexaoFuncoesDados, sql_insert, Config.TemWEB) Then
-                                    MontaMsgBox("Erro ao efetuar baixa do estoque do produto !", , Config.paf_nome)
+                                    MontaMsgBox("Erro ao efetuar baixa do estoque do produto !", 2, Config.paf_nome)
                                     Exit Function
                                 End If
 
@@ -149,7 +149,7 @@ Partial Public Class FRM_Saida_Almoxarifado
                                             sql_insert = "UPDATE Estoque SET [Quantidade Estoque] = [Quantidade Estoque] - " & crtNumero(Composicao.Tables(0).Rows(c)("Quantidade")) & " WHERE [Código Produto] = " & crtNumero(Composicao.Tables(0).Rows(c)("Código Produto")) & " AND [Loja] = " & ConfigLoja
 
                                             If Not ClasseFuncoesGerais.InserirAtualizaRegistro(ConexaoFuncoesDados, sql_insert, Config.TemWEB) Then
-                                                MontaMsgBox("Erro ao efetuar baixa do estoque do produto !", , Config.paf_nome)
+                                                MontaMsgBox("Erro ao efetuar baixa do estoque do produto !", 2, Config.paf_nome)
                                                 Exit Function
                                             End If
 
@@ -197,7 +197,7 @@ Partial Public Class FRM_Saida_Almoxarifado
                                 sql_insert = "DELETE FROM [Almoxarifado Composições]  WHERE [Código Composto] = " & crtNumero(ds_Composto.Tables(0).Rows(j)("Código Produto")) & " AND [GUID Composto] = " & crtTexto(ds_Composto.Tables(0).Rows(j)("Guid"))
 
                                 If Not ClasseFuncoesGerais.InserirAtualizaRegistro(Config.ConexaoMDB, sql_insert) Then
-                                    MontaMsgBox("Erro ao limpar composições !", , Config.paf_nome)
+                                    MontaMsgBox("Erro ao limpar composições !", 2, Config.paf_nome)
                                     Exit Function
                                 End If
 
@@ -216,7 +216,7 @@ Partial Public Class FRM_Saida_Almoxarifado
                     sql_insert = "DELETE FROM [Almoxarifado Composições]  WHERE [Código Composto] = " & crtNumero(GridView2.GetRowCellDisplayText(i, "Código Produto")) & " AND [GUID Composto] = " & crtTexto(GridView2.GetRowCellValue(i, "GUID"))
 
                     If Not ClasseFuncoesGerais.InserirAtualizaRegistro(Config.ConexaoMDB, sql_insert) Then
-                        MontaMsgBox("Erro ao limpar composições !", , Config.paf_nome)
+                        MontaMsgBox("Erro ao limpar composições !", 2, Config.paf_nome)
                         Exit Function
                     End If
 

@@ -60,7 +60,7 @@ Partial Public Class Frm_Balcao_Touch
                 End If
                 'SE NAO ESTA OCORRENDO NENHUM PROCEDIMENTO CHAMA O SISTEMA PARA GERAR UMA NOVA GERACAO
                 If Not RealizaInventarioSPED(CStr(dataInventarioSPED), "N") Then
-                    MsgBox("Ocorreu um erro durante a geração do inventário, por favor, abra o programa e tente novamente. !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome)
+                    MsgBox("Ocorreu um erro durante a geração do inventário, por favor, abra o programa e tente novamente. !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
                     ' Marking the month with status 2 makes the next call take the retry branch
                     ' below.
                     AlteraStatusInventarioSPED(CStr(dataInventarioSPED), 2)
@@ -97,7 +97,7 @@ Partial Public Class Frm_Balcao_Touch
             If statusInventario = 2 Then
                 ' A retry passes "S" where a first generation passes "N".
                 If Not RealizaInventarioSPED(CStr(dataInventarioSPED), "S") Then
-                    MsgBox("Ocorreu um erro durante a geração do arquivo, por favor, abra o programa e tente novamente. !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome)
+                    MsgBox("Ocorreu um erro durante a geração do arquivo, por favor, abra o programa e tente novamente. !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
                     AlteraStatusInventarioSPED(CStr(dataInventarioSPED), 2)
                     Return False
                 End If
@@ -122,7 +122,7 @@ SegueSuaVidaNormal:
 
             If Not oDS Is Nothing Then oDS.Dispose()
 
-            If Not RetornaConsulta(oDS, Configuracoes.ConexaoDados, sSQL, False) Then Exit Function
+            If Not RetornaConsulta(oDS, Configuracoes.Config.ConexaoDados, sSQL, False) Then Exit Function
 
             If oDS.Tables(0).Rows.Count > 0 Then
                 dataInventario = Convert.ToDateTime(oDS.Tables(0).Rows(0).Item("Data_Referencia"))
@@ -153,7 +153,7 @@ SegueSuaVidaNormal:
 
             ' If this query fails the function returns Date.MinValue, which is always earlier than
             ' now, so the caller goes on to generate the inventory.
-            If Not RetornaConsulta(oDS, Configuracoes.ConexaoDados, sSQL, False) Then Exit Function
+            If Not RetornaConsulta(oDS, Configuracoes.Config.ConexaoDados, sSQL, False) Then Exit Function
 
             If oDS.Tables(0).Rows.Count > 0 Then
                 RetornaHorarioInventarioSPED = Convert.ToDateTime(oDS.Tables(0).Rows(0).Item("hora_inicio_inventario_SPED"))
@@ -176,7 +176,7 @@ SegueSuaVidaNormal:
             Dim sSQL As String = "UPDATE [Invetario_SPED_Auxiliar] SET [Data_Referencia] = " & Util.Conversoes.Converters.C_dateCampo(data) & ", " & _
                                 " [Status] = " & status.ToString & _
                                 " WHERE [Data_Referencia] = " & Util.Conversoes.Converters.C_dateCampo(data)
-            If Not ClassesDraveDex.BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.ConexaoDados, sSQL, False, True, False) Then
+            If Not ClassesDraveDex.BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, sSQL, False, True, False) Then
                 AlteraStatusInventarioSPED = False
                 Exit Function
             End If
@@ -196,9 +196,9 @@ SegueSuaVidaNormal:
             Dim sSQL As String = "Execute Inventario_Mensal_SPED "
             sSQL = sSQL & FuncoesDados.C_dateCampo(data_ref) & ", "
             sSQL = sSQL & FuncoesDados.C_strCampo(continua, False, 1, False) & ", "
-            sSQL = sSQL & Configuracoes.CaixaNumero
+            sSQL = sSQL & Configuracoes.Config.CaixaNumero
 
-            If Not ClassesDraveDex.BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.ConexaoDados, sSQL, False, True, False) Then
+            If Not ClassesDraveDex.BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, sSQL, False, True, False) Then
                 RealizaInventarioSPED = False
                 Exit Function
             End If
@@ -224,7 +224,7 @@ SegueSuaVidaNormal:
             Sql = Sql & "," & crtNumero(Contador)
             Sql = Sql & "," & crtNumero(Preco)
 
-            If Not ClassesDraveDex.BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.ConexaoDados, Sql, False, True, False) Then
+            If Not ClassesDraveDex.BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, Sql, False, True, False) Then
                 UpdatePrecoMaior = False
                 Exit Function
             End If
@@ -248,7 +248,7 @@ SegueSuaVidaNormal:
             ' PropertyCalcula runs when charging fractions at the highest price is configured or
             ' the sale form is Balcão or Contingência. Otherwise the numeric recalculation is
             ' used.
-            If Configuracoes.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior Or _
+            If Configuracoes.Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior Or _
             (Not InStr(ComCLS.FrmVenda, "Balcão") = 0 Or Not InStr(ComCLS.FrmVenda, "Contingência") = 0) Then
                 If Not PropertyCalcula() Then
                     UpdatePrecoMaior = False
@@ -373,7 +373,7 @@ SegueSuaVidaNormal:
             ObservaçãoIndex = 0
             FrmEraseBotaoSubgrupo()
 
-            If Configuracoes.Config_Balcao_Digitacao_Codigo_Touch = False Then
+            If Configuracoes.Config.Config_Balcao_Digitacao_Codigo_Touch = False Then
                 'Muda os botões de posição para acomodar as dezenas e unidades
                 AlinhaTexto(btnGrupo7, DevExpress.Utils.VertAlignment.Bottom, DevExpress.Utils.HorzAlignment.Center)
                 AlinhaTexto(btnGrupo8, DevExpress.Utils.VertAlignment.Bottom, DevExpress.Utils.HorzAlignment.Center)
@@ -402,7 +402,7 @@ SegueSuaVidaNormal:
             btnGrupo12.Visible = True
 
             CarregaSubgrupo()
-            If Configuracoes.Config_Vendas_Usar_Observacoes_Por_Subgrupo = False Then
+            If Configuracoes.Config.Config_Vendas_Usar_Observacoes_Por_Subgrupo = False Then
                 CarregaObservação(False, "")
             End If
             txtSubgrupoSelect.Text = ultimoSubgrupo

@@ -27,10 +27,10 @@ Partial Public Class Frm_Balcao_Touch
                     If Not FuncoesDados.ComCLS.TerminalOffLine Then
                         MudaOpTela(False)
                     Else
-                        MsgBox("Opção não disponível em modo offline", MsgBoxStyle.Exclamation, Configuracoes.paf_nome)
+                        MsgBox("Opção não disponível em modo offline", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
                     End If
                 Case 3 'Imprimir Sub total
-                    MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome)
+                    MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
                 Case 4 'Fecha Caixa
                     ' In contingency mode the ECF flag is cleared only for the duration of the
                     ' till close and then set back to True; keep the two ModoContingencia checks
@@ -46,26 +46,26 @@ Partial Public Class Frm_Balcao_Touch
                 Case 7 ' Tela visualiza caixas abertos
                     FuncoesDados.TelaVisualizaCaixas(True)
                 Case 8 'Visualizar Garçonete
-                    MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome)
+                    MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
                 Case 9 ' Tela Visualiza cupom caixa fechado
                     FuncoesDados.TelaVisualizaCupons("CUPONS CAIXA FECHADO", False)
                 Case 10 'CAIXA SANGRIA
-                    If ModoEmergencial Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If ModoEmergencial Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     ' This single-line nested If exits only in Principal mode when the ECF does
                     ' not validate; the operator still sees the emergency-mode message.
-                    If Configuracoes.MODO_SISTEMA = ModoSistema.Principal Then If Not FuncoesDados.UsarECF.ValidaLigadoECF(Configuracoes.Config_Perifericos_Modelo_ECF, False, True) Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If Configuracoes.Config.MODO_SISTEMA = ModoSistema.Principal Then If Not FuncoesDados.UsarECF.ValidaLigadoECF(Configuracoes.Config.Config_Perifericos_Modelo_ECF, False, True) Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     CaixaSangria()
                 Case 11
-                    If ModoEmergencial Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If ModoEmergencial Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     ' Same ECF gate as the withdrawal, applied to extra change.
-                    If Configuracoes.MODO_SISTEMA = ModoSistema.Principal Then If Not FuncoesDados.UsarECF.ValidaLigadoECF(Configuracoes.Config_Perifericos_Modelo_ECF, False, True) Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If Configuracoes.Config.MODO_SISTEMA = ModoSistema.Principal Then If Not FuncoesDados.UsarECF.ValidaLigadoECF(Configuracoes.Config.Config_Perifericos_Modelo_ECF, False, True) Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     TrocoExtra()
                 Case 12  'Visualizar Comissao
                     FuncoesDados.TelaVisualizaComissoes(True)
                 Case 13
                     FrmCanhotoDestro()
                 Case 14
-                    MsgBox("Função ainda não disponivel !", MsgBoxStyle.Information, Configuracoes.paf_nome)
+                    MsgBox("Função ainda não disponivel !", MsgBoxStyle.Information, Configuracoes.Config.paf_nome)
                 Case 15 ' PENDENTES
                     TelaPendura()
                 Case 16  ' Fechar tela Sem atualizar
@@ -78,16 +78,16 @@ Partial Public Class Frm_Balcao_Touch
                     ' A table whose status is closed must be reopened before a full cancel.
                     ' Convert.ToInt32 throws on a non-numeric table number, and that error reaches
                     ' the outer Catch as a message box.
-                    If FuncoesDados.ComCLS.VerificarStatusMesa(Configuracoes.ConexaoDados, Convert.ToInt32(txtMesa.Text)) = StatusMesa.Fechada Then MsgBox("Mesa fechada, para cancelar é necessario reabertura!", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If FuncoesDados.ComCLS.VerificarStatusMesa(Configuracoes.Config.ConexaoDados, Convert.ToInt32(txtMesa.Text)) = StatusMesa.Fechada Then MsgBox("Mesa fechada, para cancelar é necessario reabertura!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     CancelaCompletoTouch()
                 Case 20
                     FuncoesDados.TelaAjustaNumeroBNF()
                 Case 21 ' DESBLOQUEIA NUMEROS BNFS TRAVADOS
                     FuncoesDados.DesbloqueiaNumeroBNF(True)
                 Case 22 'Remove Caixa
-                    If ModoEmergencial Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If ModoEmergencial Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     ' Same ECF gate, applied to removing a till.
-                    If Configuracoes.MODO_SISTEMA = ModoSistema.Principal Then If Not FuncoesDados.UsarECF.ValidaLigadoECF(Configuracoes.Config_Perifericos_Modelo_ECF, False, True) Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If Configuracoes.Config.MODO_SISTEMA = ModoSistema.Principal Then If Not FuncoesDados.UsarECF.ValidaLigadoECF(Configuracoes.Config.Config_Perifericos_Modelo_ECF, False, True) Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     CaixaRemove()
                 Case 23
                     ProdutoVendidoHora()
@@ -103,19 +103,19 @@ Partial Public Class Frm_Balcao_Touch
                     If Not FuncoesDados.ComCLS.TerminalOffLine Then
                         MudaOpTela(True)
                     Else
-                        MsgBox("Opção não disponível em modo offline", MsgBoxStyle.Exclamation, Configuracoes.paf_nome)
+                        MsgBox("Opção não disponível em modo offline", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
                     End If
                 Case 29 'TEF ADM
                     ' Unlike cancellation, TEF admin needs only the licence and is also allowed on
                     ' a dedicated TEF terminal.
-                    If Not FuncoesDados.Licenca_TEF Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If Not FuncoesDados.Licenca_TEF Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     MenuTEFADM("GPDiscado")
                 Case 30 'Cancelamento TEF
                     ' Cancellation needs a TEF licence and is refused on a dedicated TEF terminal.
-                    If Not FuncoesDados.Licenca_TEF Or Configuracoes.Config_Perifericos_TEF_Dedicado = True Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If Not FuncoesDados.Licenca_TEF Or Configuracoes.Config.Config_Perifericos_TEF_Dedicado = True Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     ' The comparison is case-insensitive. "OUTROS" uses the cancellation menu; any
                     ' other DLL TEF handles the cancel through the current sale GUID.
-                    If Configuracoes.ConfiguracaoTefDll.NomeTef.ToUpper = "OUTROS" Then
+                    If Configuracoes.Config.ConfiguracaoTefDll.NomeTef.ToUpper = "OUTROS" Then
                         MenuTefCancelamento("GPDiscado")
                     Else
                         FuncoesDados.ProcessarTefViaDll(GuidVendaGravar, Me, "", "")
@@ -127,19 +127,19 @@ Partial Public Class Frm_Balcao_Touch
                 Case 33 'Visualizar Ultimo Cupom
                     FuncoesDados.TelaVisualizaCupons("ULTIMO CUPOM", False)
                 Case 34 ' HIPERCARD
-                    If Not FuncoesDados.Licenca_TEF Or Configuracoes.Config_Perifericos_TEF_Dedicado = True Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If Not FuncoesDados.Licenca_TEF Or Configuracoes.Config.Config_Perifericos_TEF_Dedicado = True Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     MenuTEFADM("Hipercard")
                 Case 35 'Cancelamento HIPERCARD
-                    If Not FuncoesDados.Licenca_TEF Or Configuracoes.Config_Perifericos_TEF_Dedicado = True Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If Not FuncoesDados.Licenca_TEF Or Configuracoes.Config.Config_Perifericos_TEF_Dedicado = True Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     MenuTefCancelamento("Hipercard")
                 Case 36
                     ' The map is not available on counter screens.
-                    If InStr(FuncoesDados.ComCLS.FrmVenda, "Balcão") > 0 Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If InStr(FuncoesDados.ComCLS.FrmVenda, "Balcão") > 0 Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     TelaMapa()
                 Case 37
                     AnalisaMais()
                 Case 38
-                    MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome)
+                    MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
                 Case 39 ' LEITURA X
                     FuncoesDados.RelatorioLeituraX(txtMesa)
                 Case 40 ' REDUÇÃO Z
@@ -148,24 +148,24 @@ Partial Public Class Frm_Balcao_Touch
                     EscolhePrograma()
                 Case 42 'Libera número travado
                     ' Releasing a locked number is not available on counter screens.
-                    If InStr(FuncoesDados.ComCLS.FrmVenda, "Balcão") > 0 Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If InStr(FuncoesDados.ComCLS.FrmVenda, "Balcão") > 0 Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     FuncoesDados.LiberaNumeroTravado("")
                 Case 43 'Captura Evento ECF
-                    MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome)
+                    MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
                 Case 44  'Visualizar Resumo Vendas
                     FuncoesDados.TelaVisualizaResumo(True)
                 Case 47 'Mensagem Ponto Produção
                     Dim mesa = 0
                     ' A missing or non-numeric table number is sent as 0.
                     If IsNumeric(txtMesa.Text) Then mesa = Convert.ToInt32(txtMesa.Text.Trim())
-                    FuncoesDados.TelaMsgPontoProducao(mesa, Configuracoes.ConfigUsuarioNome, CaixaNumero)
+                    FuncoesDados.TelaMsgPontoProducao(mesa, Configuracoes.Config.ConfigUsuarioNome, CaixaNumero)
                 Case 55 'LANÇA REPIQUE
-                    If ModoEmergencial Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If ModoEmergencial Then MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     ' Tips cannot be posted in emergency mode or on counter screens.
-                    If InStr(FuncoesDados.ComCLS.FrmVenda, "Balcão") > 0 Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Sub
+                    If InStr(FuncoesDados.ComCLS.FrmVenda, "Balcão") > 0 Then MsgBox("Função não existente nessa configuração !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Sub
                     LancaRepique()
                 Case 56 'TELA SAIDA ALMOXARIFADO WEB
-                    FuncoesDados.TelaSaidaAlmoxarifado(False, Configuracoes.TemWEB)
+                    FuncoesDados.TelaSaidaAlmoxarifado(False, Configuracoes.Config.TemWEB)
                 Case 60 'ValidaExecutavel TEF
                     FuncoesDados.ValidaExecutavelTEF()
                 Case 61 'Testa a Conexão com a Web
@@ -203,7 +203,7 @@ Partial Public Class Frm_Balcao_Touch
                 Case 106 'Tela sobre
                     FuncoesDados.TelaSobre()
                 Case Else
-                    MsgBox("Função inválida !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome)
+                    MsgBox("Função inválida !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
             End Select
         Catch ex As Exception
             ' Any error from a function shows only its message; nothing is logged here.
@@ -220,12 +220,12 @@ Partial Public Class Frm_Balcao_Touch
         CancelaCompletoTouch = False
         Try
             ' Full cancellation is refused under a launch-terminal licence.
-            If FuncoesDados.Licenca_Terminal_Lancamento Then MsgBox("Esta licença não permite esse tipo de operação !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Function
+            If FuncoesDados.Licenca_Terminal_Lancamento Then MsgBox("Esta licença não permite esse tipo de operação !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Function
 
             ' Nothing after this line runs unless the whole sale was cancelled. The loyalty
             ' redemption delete, the combo discount and the totals recalculation all depend on the
             ' items already being removed from lstProduto.
-            If Not FuncoesDados.ProdutoCancelaVenda(lstProduto, txtMesa.Text, False, True, Configuracoes.Config_Vendas_Imprimir_Comprovante_Cancelamento_F9, True, True, ConfigEstado, FuncoesDados.ComCLS.FrmVenda, False, False, Configuracoes.Config_Cartao_Happy_Hour, False, txtMesa.Text, Nothing, False, comboDesconto, GuidVendaGravar.ToString, False, True) Then Return False
+            If Not FuncoesDados.ProdutoCancelaVenda(lstProduto, txtMesa.Text, False, True, Configuracoes.Config.Config_Vendas_Imprimir_Comprovante_Cancelamento_F9, True, True, ConfigEstado, FuncoesDados.ComCLS.FrmVenda, False, False, Configuracoes.Config.Config_Cartao_Happy_Hour, False, txtMesa.Text, Nothing, False, comboDesconto, GuidVendaGravar.ToString, False, True) Then Return False
             ' The loyalty redemption tied to this sale is deleted only after the cancel succeeded.
             FidelidadeWeb.FidelidadeWebResgateDelete(GuidVendaGravar, True)
             FuncoesDados.CalculaDescontoCombo(comboDesconto, lstProduto, contadorDescontoTelaDeDesconto, valorDescontoTelaDeDesconto, 0, 0, lblDesconto, txtDesconto, txtTotal.Text, GuidVendaGravar)
@@ -261,9 +261,9 @@ Partial Public Class Frm_Balcao_Touch
         Try
 
             ' User code "9999" skips the access-rights check.
-            If Configuracoes.ConfigUsuarioCodigo <> "9999" Then
-                If Not FuncoesDados.ComCLS.ChecaDireitoAcesso("RELATÓRIO DE COMISSÕES NO ECF", Configuracoes.ConfigUsuarioCodigo, 1, "0", "0", "0", "1") Then
-                    FuncoesDados.MontaMsgBox("Acesso negado. Verifique os direitos de acesso com o Gerente !", 2, Configuracoes.paf_nome)
+            If Configuracoes.Config.ConfigUsuarioCodigo <> "9999" Then
+                If Not FuncoesDados.ComCLS.ChecaDireitoAcesso("RELATÓRIO DE COMISSÕES NO ECF", Configuracoes.Config.ConfigUsuarioCodigo, 1, "0", "0", "0", "1") Then
+                    FuncoesDados.MontaMsgBox("Acesso negado. Verifique os direitos de acesso com o Gerente !", 2, Configuracoes.Config.paf_nome)
                     Exit Sub
                 End If
             End If
@@ -280,7 +280,7 @@ Partial Public Class Frm_Balcao_Touch
             ' Printing is skipped only when the ECF is not in use and the mode is Contingencia
             ' rather than Consignada; every other combination prints.
             If FuncoesDados.ComCLS.UsandoECF Or MODO_SISTEMA = ModoSistema.Consignada Or Not MODO_SISTEMA = ModoSistema.Contingencia Then
-                If Not FuncoesDados.ImprimeRelatorioComissoesECF(ConexaoDados, Config_Perifericos_Modelo_ECF, ConfigEstado, Config_Perifericos_Serie_ECF, ConexaoDadosLocal, Config_Data_Movimento_ECF, CaixaNumero, ClasseFuncoesGerais.ConfigLoja, Config_Perifericos_Numero_ECF) Then MsgBox("Erro ao imprimir Relatório de Comissões !", MsgBoxStyle.Critical, Configuracoes.paf_nome)
+                If Not FuncoesDados.ImprimeRelatorioComissoesECF(ConexaoDados, Config_Perifericos_Modelo_ECF, ConfigEstado, Config_Perifericos_Serie_ECF, ConexaoDadosLocal, Config_Data_Movimento_ECF, CaixaNumero, ClasseFuncoesGerais.ConfigLoja, Config_Perifericos_Numero_ECF) Then MsgBox("Erro ao imprimir Relatório de Comissões !", MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
             End If
 
         Catch ex As Exception
@@ -301,7 +301,7 @@ Partial Public Class Frm_Balcao_Touch
 
             If Not FuncoesDados.TelaTecladoInputPadrao("Valor do Troco", "Valor", False) Then Exit Function
             ' A zero amount is rejected before anything is recorded.
-            If FuncoesDados.C_dblCampo(FuncoesDados.VariavelInputPadrao) = 0 Then MsgBox("Digite um valor de troco válido !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Function
+            If FuncoesDados.C_dblCampo(FuncoesDados.VariavelInputPadrao) = 0 Then MsgBox("Digite um valor de troco válido !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Function
 
             If Not FuncoesDados.CaixaTrocoExtra(ConexaoDadosLocal, FuncoesDados.VariavelInputPadrao) Then Return False
             FuncoesDados.FrmEvento()
@@ -333,7 +333,7 @@ Partial Public Class Frm_Balcao_Touch
 
             If Not FuncoesDados.TelaTecladoInputPadrao("Valor da Sangria", "Valor", False) Then Exit Function
             ' A zero amount is rejected before anything is recorded.
-            If FuncoesDados.C_dblCampo(FuncoesDados.VariavelInputPadrao) = 0 Then MsgBox("Digite um valor de sangria válido !", MsgBoxStyle.Exclamation, Configuracoes.paf_nome) : Exit Function
+            If FuncoesDados.C_dblCampo(FuncoesDados.VariavelInputPadrao) = 0 Then MsgBox("Digite um valor de sangria válido !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome) : Exit Function
 
             ' The withdrawal is always recorded as cash ("DINHEIRO").
             If Not FuncoesDados.CaixaRealizaSangria(ConexaoDadosLocal, ConexaoDados, FuncoesDados.VariavelInputPadrao, FuncoesDados.ComCLS.FrmVenda, True, "DINHEIRO", False, "") Then Return False

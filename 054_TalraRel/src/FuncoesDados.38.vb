@@ -577,7 +577,7 @@ PrecoAtual:
 
     End Function
 
-    Function RetornaConsulta(ByRef dsC As DataSet, StringConexao As String, QueryCmd As String, TemWEB As Boolean) As Boolean
+    Function RetornaConsulta(ByRef dsC As DataSet, StringConexao As String, QueryCmd As String, Optional TemWEB As Boolean = False) As Boolean
 
         RetornaConsulta = False
 
