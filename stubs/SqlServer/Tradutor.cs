@@ -33,7 +33,7 @@ class Tradutor : TSqlFragmentVisitor
         raiz.Accept(this);
     }
 
-    public static string Q(string nome) => "`" + nome.Replace("`", "``") + "`";
+    public static string Q(string nome) => "`" + nome.TrimEnd(' ').Replace("`", "``") + "`"; // SQL Server ignores trailing spaces in names
     public static string L(string texto) => "'" + texto.Replace("'", "''") + "'";
 
     void Regra(TSqlFragment f, Func<string> r) => Regra(f.FirstTokenIndex, f.LastTokenIndex, f, r);
