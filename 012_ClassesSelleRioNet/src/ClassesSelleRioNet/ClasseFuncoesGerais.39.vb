@@ -6,7 +6,6 @@ Imports Util
 Imports System.Data.SqlClient
 Imports System.Math
 Imports System.Runtime.Serialization.Formatters.Binary
-Imports System.Text.RegularExpressions.Regex
 Imports DevExpress.Data
 Imports System.Data.Common
 Imports System.Transactions
