@@ -4173,8 +4173,8 @@ GO
 CREATE TABLE [NFe] (
 [ImpressaoRetratoDanfe] varchar(100) NULL,
 [Homologacao] varchar(100) NULL,
-[VersaoEmissor] int NULL,
-[VersaoLayout] int NULL,
+[VersaoEmissor] varchar(10) NULL,
+[VersaoLayout] varchar(10) NULL,
 [NaturezaOp] varchar(100) NULL,
 [VENDA] varchar(100) NULL,
 [AssinarXMLNFe] text NULL,
@@ -11214,8 +11214,10 @@ AS
 SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
 GO
 CREATE PROCEDURE [NFE_Gera_Proximo_Numero]
+@Loja int = NULL
 AS
-SELECT * FROM [NFe]
+UPDATE [Lojas] SET [Num_NFe_Atual] = ISNULL(CAST([Num_NFe_Atual] AS int), 0) + 1 WHERE [Código Loja] = @Loja
+SELECT CAST([Num_NFe_Atual] AS int) AS [NUM_NFE_ATUAL] FROM [Lojas] WHERE [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [NFe_InserirClienteZero]
 @Nome_Cliente varchar(255) = NULL

@@ -1,0 +1,119 @@
+Imports System.IO
+Imports System.Security.Cryptography.Xml
+Imports System.Xml
+Imports ClassesMisterChefNet
+Imports ClassesMisterChefNet.Configuracoes
+Imports Xunit
+
+Public Class NFeTests
+
+    Private Const SenhaPfx As String = "senha"
+
+    ''' <summary>
+    ''' A self-signed certificate with its private key put in the user's store (My) the way Mono
+    ''' keeps one (certmgr; X509Store.Add leaves the key out); returns its thumbprint.
+    ''' </summary>
+    Private Shared Function CertificadoNaLoja(ByVal nome As String) As String
+        Dim pasta As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(pasta)
+        Executa("openssl", "req -x509 -newkey rsa:2048 -nodes -days 2 -subj ""/CN=" & nome & """ -keyout key.pem -out cert.pem", pasta)
+        Executa("openssl", "pkcs12 -export -inkey key.pem -in cert.pem -out cert.pfx -passout pass:" & SenhaPfx &
+                " -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1", pasta)
+        Executa("certmgr", "-add -c -p " & SenhaPfx & " My cert.pfx", pasta)
+        Dim impressao As String = New Security.Cryptography.X509Certificates.X509Certificate2(Path.Combine(pasta, "cert.pfx"), SenhaPfx).Thumbprint
+        Directory.Delete(pasta, True)
+        Return impressao
+    End Function
+
+    Private Shared Sub Executa(ByVal programa As String, ByVal argumentos As String, ByVal pasta As String)
+        Using p As Process = Process.Start(New ProcessStartInfo(programa, argumentos) With {.WorkingDirectory = pasta, .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            Dim saida As String = p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd()
+            p.WaitForExit()
+            If p.ExitCode <> 0 Then Throw New InvalidOperationException(programa & " " & argumentos & ": " & saida)
+        End Using
+    End Sub
+
+    Private Shared Function Itens() As DataSet
+        Dim tabela As New DataTable
+        For Each coluna As String In {"Código Produto", "Nome Produto", "Preço", "Imposto", "Tributo", "Quantidade", "Unidade", "Cobrar Serviço",
+                                      "ValorTributosFederais", "ValorTributosEstaduais", "ValorTributosMunicipais", "Fonte", "Chave", "COD_NCM", "CFOP", "CST", "CSOSN",
+                                      "BC_ICMSST_Entrada", "Valor_ICMSST_Entrada", "PER_REDUCAO_BC_ICMS", "PIS_valor", "PIS", "PIS_Tipo_Calculo", "CST_PIS",
+                                      "CST_COFINS", "COFINS_TIPO_CALCULO", "COFINS_VALOR", "COFINS", "valorDesconto", "descontoSocioTorcedor"}
+            tabela.Columns.Add(coluna, GetType(Object))
+        Next
+        ' a taxed pizza (CST 00 at 18%) and a soda under tax substitution (CST 60), PIS/COFINS by rate
+        tabela.Rows.Add(601, "PIZZA MUSSARELA", 25D, 18D, "T", 2D, "UN", True, 1.5D, 2D, 0D, "IBPT", "A1", "19059090", "5102", "000", False,
+                        0D, 0D, 0D, 0D, 1.65D, "PERCENTUAL", "01", "01", "PERCENTUAL", 0D, 7.6D, 0D, 0D)
+        tabela.Rows.Add(602, "REFRIGERANTE LATA", 5.5D, 18D, "F", 3D, "UN", True, 0.5D, 1D, 0D, "IBPT", "A1", "22021000", "5405", "060", False,
+                        0D, 0D, 0D, 0D, 1.65D, "PERCENTUAL", "01", "01", "PERCENTUAL", 0D, 7.6D, 0D, 0D)
+        Dim ds As New DataSet
+        ds.Tables.Add(tabela)
+        Return ds
+    End Function
+
+    <Fact>
+    Public Sub J012_18_NFeMontadaAssinadaESalvaParaEnvio()
+        Ambiente.Prepara()
+        Dim nomeCertificado As String = "CN=RESTAURANTE NFE " & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+        Dim impressao As String = CertificadoNaLoja(nomeCertificado.Substring(3))
+        Try
+            Ambiente.Consulta("INSERT INTO [NFe] ([ImpressaoRetratoDanfe], [Homologacao], [VersaoEmissor], [VersaoLayout], [NaturezaOp], [AssinarXMLNFe], [ApresentarTextoLeiOlhoNoImposto_NFe], [Serie]) " &
+                              "VALUES ('True', 'True', '1.72', '4.00', 'VENDA', 'True', 'False', '918'); " &
+                              "DELETE FROM [IBGE UF] WHERE [Sigla UF] = 'SP'; DELETE FROM [IBGE Municipio] WHERE [Codigo IBGE] = 3550308; " &
+                              "INSERT INTO [IBGE UF] ([Codigo IBGE], [Sigla UF]) VALUES (35, 'SP'); INSERT INTO [IBGE Municipio] ([Codigo IBGE], [Municipio]) VALUES (3550308, 'SAO PAULO'); " &
+                              "UPDATE [Lojas] SET [CNPJ] = '12.345.678/0001-95', " & ' the schema's store 1 (SP, SAO PAULO) with what an NF-e asks of it
+                              "[Endereço] = 'RUA AUGUSTA', [Número] = 100, [Bairro] = 'CONSOLACAO', [CEP] = '01305-000', [DDD] = '11', [Telefone] = '3333-4444', [Inscrição Estadual] = '111.222.333.444', " &
+                              "[SERIE] = '1', [NOMECERTIFICADO] = '" & nomeCertificado & "', [Num_NFe_Atual] = '41' WHERE [Código Loja] = 1")
+            ClasseFuncoesGerais.ConfigLoja = "1"
+            Config.ConfigEstado = "SP" ' the store's state, as a passed licence check leaves it
+            Dim cls As New ClasseFuncoesGerais
+            Dim chave As String = ""
+            Dim emitiu As Boolean
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() emitiu = cls.EmiteNFe("0", Config.ConexaoDados, "0", "1", "66,50", "JURIDICA", "CLIENTE EXEMPLO LTDA", "98.765.432/0001-10",
+                                                                                   "AVENIDA PAULISTA", "1000", "", "BELA VISTA", "01310-100", "SAO PAULO", "11", "5555-6666", "SP", "ISENTO",
+                                                                                   Itens(), chave, "cliente@example.com", "", "1", False, "", "1"))
+            Assert.True(mensagens.Count = 0, String.Join(";", mensagens))
+            Assert.True(emitiu)
+            Assert.Equal("42", cls.Retorno1) ' the store's next number
+
+            ' key: UF, year/month, CNPJ, model 55, series, number, emission type, code, check digit (mod 11)
+            Assert.Matches("^35\d{4}12345678000195550010000000421\d{9}$", chave)
+            Dim soma As Integer = 0
+            For i As Integer = 0 To 42
+                soma += CInt(chave(42 - i).ToString()) * (2 + i Mod 8)
+            Next
+            Assert.Equal(If(soma Mod 11 < 2, 0, 11 - soma Mod 11), CInt(chave(43).ToString()))
+
+            Dim xml As New XmlDocument With {.PreserveWhitespace = True}
+            xml.Load("C:/Ms/SelleRioNet/NF-e/Enviar/" & chave & ".xml")
+            Dim ns As New XmlNamespaceManager(xml.NameTable)
+            ns.AddNamespace("n", "http://www.portalfiscal.inf.br/nfe")
+            ns.AddNamespace("d", SignedXml.XmlDsigNamespaceUrl)
+            Assert.Equal("NFe" & chave, xml.SelectSingleNode("//n:infNFe/@Id", ns).Value)
+            Assert.Equal(chave.Substring(43), xml.SelectSingleNode("//n:ide/n:cDV", ns).InnerText)
+            Dim itensNota As XmlNodeList = xml.SelectNodes("//n:det", ns)
+            Assert.Equal(2, itensNota.Count)
+            Assert.Equal("PIZZA MUSSARELA", itensNota(0).SelectSingleNode("n:prod/n:xProd", ns).InnerText)
+            Assert.Equal("50.00", itensNota(0).SelectSingleNode("n:prod/n:vProd", ns).InnerText)
+            Assert.Equal("9.00", itensNota(0).SelectSingleNode("n:imposto/n:ICMS/n:ICMS00/n:vICMS", ns).InnerText)
+            Assert.Equal("16.50", itensNota(1).SelectSingleNode("n:prod/n:vProd", ns).InnerText)
+            Assert.Equal("60", itensNota(1).SelectSingleNode("n:imposto/n:ICMS/n:ICMS60/n:CST", ns).InnerText)
+            Assert.Equal("66.50", xml.SelectSingleNode("//n:ICMSTot/n:vProd", ns).InnerText)
+            Assert.Equal("9.00", xml.SelectSingleNode("//n:ICMSTot/n:vICMS", ns).InnerText)
+            Assert.Equal("66.50", xml.SelectSingleNode("//n:ICMSTot/n:vNF", ns).InnerText)
+            Assert.Equal("5.00", xml.SelectSingleNode("//n:ICMSTot/n:vTotTrib", ns).InnerText)
+
+            ' signed with the store's certificate, and the signature holds
+            Dim assinatura As New SignedXml(xml)
+            assinatura.LoadXml(CType(xml.SelectSingleNode("//d:Signature", ns), XmlElement))
+            Assert.True(assinatura.CheckSignature())
+            Assert.Equal(nomeCertificado, New Security.Cryptography.X509Certificates.X509Certificate2(Convert.FromBase64String(xml.SelectSingleNode("//d:X509Certificate", ns).InnerText)).Subject)
+        Finally
+            Ambiente.Consulta("DELETE FROM [NFe] WHERE [Serie] = '918'; DELETE FROM [IBGE UF] WHERE [Sigla UF] = 'SP'; DELETE FROM [IBGE Municipio] WHERE [Codigo IBGE] = 3550308; " &
+                              "UPDATE [Lojas] SET [CNPJ] = NULL, [Endereço] = NULL, [Número] = NULL, [Bairro] = NULL, " &
+                              "[CEP] = NULL, [DDD] = NULL, [Telefone] = NULL, [Inscrição Estadual] = NULL, [SERIE] = NULL, [NOMECERTIFICADO] = NULL, [Num_NFe_Atual] = NULL WHERE [Código Loja] = 1")
+            Executa("certmgr", "-del -c My " & impressao, Path.GetTempPath())
+        End Try
+    End Sub
+
+End Class
