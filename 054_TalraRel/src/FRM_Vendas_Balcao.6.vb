@@ -51,7 +51,7 @@ Partial Public Class FRM_Vendas_Balcao
                     Return False
                 End If
 
-                Fidelidade.FidelidadeWeb.TrataCpfFidelidade(GuidVendaGravar.ToString(), ModoContingencia, lstProduto.Items.Count, False, True)
+                FidelidadeWeb.TrataCpfFidelidade(GuidVendaGravar.ToString(), ModoContingencia, lstProduto.Items.Count, False, True)
                 IntegrarSocioTorcedor.GetCpfSocioTorcedor(False, arzMesa, Me)
 
             End If
