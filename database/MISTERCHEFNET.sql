@@ -13634,6 +13634,20 @@ CREATE PROCEDURE [PedidosOnline_Apurar_Comissao_Integracao]
 AS
 SELECT I.[NomeIntegracao], I.[Plano Contas 1], I.[Plano Contas 2], getdate() AS [DataFatura], DATEADD(day, 30, getdate()) AS [DataVencimento], SUM(CASE WHEN I.[TipoComissao] = 'VALOR' THEN I.[Comissao] ELSE P.[ValorTotal] * I.[Comissao] / 100 END) AS [ComissaoPedidosOnline] FROM [PedidosOnline] P INNER JOIN [IntegracaoPedidosOnline] I ON I.[CodigoIntegracao] = P.[CodigoIntegracao] WHERE I.[GerarContasAPagar] = 1 GROUP BY I.[NomeIntegracao], I.[Plano Contas 1], I.[Plano Contas 2]
 GO
+CREATE TABLE [Controle Impressos] (
+[Contador] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+[Maquina] varchar(100) NULL,
+[IdUnico] varchar(50) NULL,
+[Data] datetime NULL
+)
+GO
+CREATE PROCEDURE [GeraControleImpressos]
+@Maquina varchar(100) = NULL,
+@IdUnico varchar(50) = NULL
+AS
+INSERT INTO [Controle Impressos] ([Maquina], [IdUnico], [Data]) VALUES (@Maquina, @IdUnico, getdate())
+SELECT [Contador] FROM [Controle Impressos] WHERE [IdUnico] = @IdUnico
+GO
 CREATE PROCEDURE [NumeroSessaoSat_Obter]
 AS
 INSERT INTO [NumeroSessaoSat] ([Data]) VALUES (getdate())
