@@ -250,14 +250,6 @@ Partial Public Class ClasseFuncoesGerais
 		Return Converters.C_dateCampo(Campo)
 	End Function
 
-	Public Function crtTextoFixo(ByVal Texto As String, ByVal Tamanho As Integer, ByVal Alinhamento As Integer) As String
-		Return Converters.crtTextoFixo(Texto, Tamanho, Alinhamento)
-	End Function
-
-	Public Function crtNumeroFixo(ByVal Valor As String, ByVal Inteiros As Integer, ByVal Decimais As Integer) As String
-		Return Converters.crtNumeroFixo(Valor, Inteiros, Decimais)
-	End Function
-
 	Public Function C_intCampo(ByVal Campo As String) As Integer
 		Try
 			If Campo = Nothing Then Return 0
