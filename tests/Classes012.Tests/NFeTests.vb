@@ -11,27 +11,26 @@ Public Class NFeTests
 
     ''' <summary>
     ''' A self-signed certificate with its private key put in the user's store (My) the way Mono
-    ''' keeps one (certmgr; X509Store.Add leaves the key out); returns its thumbprint.
+    ''' keeps one (certmgr; X509Store.Add leaves the key out).
     ''' </summary>
-    Private Shared Function CertificadoNaLoja(ByVal nome As String) As String
+    Private Shared Sub CertificadoNaLoja(ByVal nome As String)
         Dim pasta As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(pasta)
         Executa("openssl", "req -x509 -newkey rsa:2048 -nodes -days 2 -subj ""/CN=" & nome & """ -keyout key.pem -out cert.pem", pasta)
         Executa("openssl", "pkcs12 -export -inkey key.pem -in cert.pem -out cert.pfx -passout pass:" & SenhaPfx &
                 " -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1", pasta)
         Executa("certmgr", "-add -c -p " & SenhaPfx & " My cert.pfx", pasta)
-        Dim impressao As String = New Security.Cryptography.X509Certificates.X509Certificate2(Path.Combine(pasta, "cert.pfx"), SenhaPfx).Thumbprint
         Directory.Delete(pasta, True)
-        Return impressao
-    End Function
+    End Sub
 
-    Private Shared Sub Executa(ByVal programa As String, ByVal argumentos As String, ByVal pasta As String)
+    Private Shared Function Executa(ByVal programa As String, ByVal argumentos As String, ByVal pasta As String) As String
         Using p As Process = Process.Start(New ProcessStartInfo(programa, argumentos) With {.WorkingDirectory = pasta, .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
             Dim saida As String = p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd()
             p.WaitForExit()
             If p.ExitCode <> 0 Then Throw New InvalidOperationException(programa & " " & argumentos & ": " & saida)
+            Return saida
         End Using
-    End Sub
+    End Function
 
     Private Shared Function Itens() As DataSet
         Dim tabela As New DataTable
@@ -55,7 +54,7 @@ Public Class NFeTests
     Public Sub J012_18_NFeMontadaAssinadaESalvaParaEnvio()
         Ambiente.Prepara()
         Dim nomeCertificado As String = "CN=RESTAURANTE NFE " & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
-        Dim impressao As String = CertificadoNaLoja(nomeCertificado.Substring(3))
+        CertificadoNaLoja(nomeCertificado.Substring(3))
         Try
             Ambiente.Consulta("INSERT INTO [NFe] ([ImpressaoRetratoDanfe], [Homologacao], [VersaoEmissor], [VersaoLayout], [NaturezaOp], [AssinarXMLNFe], [ApresentarTextoLeiOlhoNoImposto_NFe], [Serie]) " &
                               "VALUES ('True', 'True', '1.72', '4.00', 'VENDA', 'True', 'False', '918'); " &
@@ -112,7 +111,10 @@ Public Class NFeTests
             Ambiente.Consulta("DELETE FROM [NFe] WHERE [Serie] = '918'; DELETE FROM [IBGE UF] WHERE [Sigla UF] = 'SP'; DELETE FROM [IBGE Municipio] WHERE [Codigo IBGE] = 3550308; " &
                               "UPDATE [Lojas] SET [CNPJ] = NULL, [Endereço] = NULL, [Número] = NULL, [Bairro] = NULL, " &
                               "[CEP] = NULL, [DDD] = NULL, [Telefone] = NULL, [Inscrição Estadual] = NULL, [SERIE] = NULL, [NOMECERTIFICADO] = NULL, [Num_NFe_Atual] = NULL WHERE [Código Loja] = 1")
-            Executa("certmgr", "-del -c My " & impressao, Path.GetTempPath())
+            ' certmgr removes a certificate by the unique hash its list shows
+            Dim lista As String = Executa("certmgr", "-list -c My", Path.GetTempPath())
+            Dim hash As String = Text.RegularExpressions.Regex.Match(lista, "Subject Name:\s+" & nomeCertificado & "\s[\s\S]*?Unique Hash:\s+(\w+)").Groups(1).Value
+            Executa("certmgr", "-del -c My " & hash, Path.GetTempPath())
         End Try
     End Sub
 
