@@ -596,7 +596,7 @@ Public Class FRM_Calendario_Aniversarios
                     PosEsq = 0
                 End If
 
-                bkr.DrawRect(New RectangleF(PosEsq, primeiraLinha, Largura, AlturaLinha), DevExpress.XtraPrinting.BorderSide.None, Drawing.Color.White, bkr.BorderColor)
+                bkr.DrawRect(New RectangleF(PosEsq, primeiraLinha, Largura, AlturaLinha), DevExpress.XtraPrinting.BorderSide.None, System.Drawing.Color.White, bkr.BorderColor)
 
 
                 ' Inset of 3 from the label's left and top edges.
@@ -604,22 +604,22 @@ Public Class FRM_Calendario_Aniversarios
                 primeiraLinha = primeiraLinha + Afastamento
 
                 row = 1
-                bkr.DrawString(dv.GetRowCellDisplayText(i, "Nome Cliente") & " " & dv.GetRowCellDisplayText(i, "Código Cliente"), Drawing.Color.Black, New RectangleF(PosEsq, primeiraLinha + Altura * (row - 1), PosDir, Altura), DevExpress.XtraPrinting.BorderSide.All)
+                bkr.DrawString(dv.GetRowCellDisplayText(i, "Nome Cliente") & " " & dv.GetRowCellDisplayText(i, "Código Cliente"), System.Drawing.Color.Black, New RectangleF(PosEsq, primeiraLinha + Altura * (row - 1), PosDir, Altura), DevExpress.XtraPrinting.BorderSide.All)
 
 
                 row = 2
-                bkr.DrawString(" ", Drawing.Color.Black, New RectangleF(PosEsq, primeiraLinha + Altura * (row - 1), PosDir, Altura), DevExpress.XtraPrinting.BorderSide.All)
+                bkr.DrawString(" ", System.Drawing.Color.Black, New RectangleF(PosEsq, primeiraLinha + Altura * (row - 1), PosDir, Altura), DevExpress.XtraPrinting.BorderSide.All)
 
 
                 row = 3
-                bkr.DrawString(dv.GetRowCellDisplayText(i, "Endereço"), Drawing.Color.Black, New RectangleF(PosEsq, primeiraLinha + Altura * (row - 1), PosDir, Altura), DevExpress.XtraPrinting.BorderSide.All)
+                bkr.DrawString(dv.GetRowCellDisplayText(i, "Endereço"), System.Drawing.Color.Black, New RectangleF(PosEsq, primeiraLinha + Altura * (row - 1), PosDir, Altura), DevExpress.XtraPrinting.BorderSide.All)
 
 
                 row = 4
-                bkr.DrawString(dv.GetRowCellDisplayText(i, "Bairro") & " " & dv.GetRowCellDisplayText(i, "Cidade") & dv.GetRowCellDisplayText(i, "Estado"), Drawing.Color.Black, New RectangleF(PosEsq, primeiraLinha + Altura * (row - 1), PosDir, Altura), DevExpress.XtraPrinting.BorderSide.All)
+                bkr.DrawString(dv.GetRowCellDisplayText(i, "Bairro") & " " & dv.GetRowCellDisplayText(i, "Cidade") & dv.GetRowCellDisplayText(i, "Estado"), System.Drawing.Color.Black, New RectangleF(PosEsq, primeiraLinha + Altura * (row - 1), PosDir, Altura), DevExpress.XtraPrinting.BorderSide.All)
 
                 row = 5
-                bkr.DrawString(dv.GetRowCellDisplayText(i, "CEP"), Drawing.Color.Black, New RectangleF(PosEsq, primeiraLinha + Altura * (row - 1), PosDir, Altura), DevExpress.XtraPrinting.BorderSide.All)
+                bkr.DrawString(dv.GetRowCellDisplayText(i, "CEP"), System.Drawing.Color.Black, New RectangleF(PosEsq, primeiraLinha + Altura * (row - 1), PosDir, Altura), DevExpress.XtraPrinting.BorderSide.All)
                 ' The right column starts at 333 + 10 = 343, so the next label sits beside this
                 ' one with a gap of 10.
                 PosEsq = Largura + posicaofrete

@@ -10,6 +10,22 @@ Partial Public Class Frm_Vendas_Periodo
 
     Private itemDataUm As String
     Private itemDataDois As String
+    ''' <summary>
+    ''' Every record type starts switched on, so all are produced unless a switch is cleared.
+    ''' </summary>
+    Dim itemGera10 As Boolean = True
+    Dim itemGera11 As Boolean = True
+    Dim itemGera50 As Boolean = True
+    Dim itemGera54 As Boolean = True
+    Dim itemGera60 As Boolean = True
+    Dim itemGera60M As Boolean = True
+    Dim itemGera60A As Boolean = True
+    Dim itemGera60D As Boolean = True
+    Dim itemGera60I As Boolean = True
+    Dim itemGera60R As Boolean = True
+    Dim itemGera61 As Boolean = True
+    Dim itemGera61R As Boolean = True
+    Dim itemGera75 As Boolean = True
 
     Private Function RetornaDataMovimento(ByVal COO As Integer, ByVal numSerieECF As String, ByVal numECF As Integer, ByVal numLoja As String, ByVal dataInicio As String, ByVal dataFim As String) As Date
         Try

@@ -470,7 +470,8 @@ AtualizaRetornosSE:
 #Region "TentaDesbloquear"
 
     'funcao que habilita o botão do menu 
-    Public Sub DesbloqueiaMenu(ByRef Botao As BarItem, ByVal Atalho As Shortcut)
+    <System.Runtime.CompilerServices.Extension()>
+    Public Sub DesbloqueiaMenu(ByRef Botao As BarItem, Optional ByVal Atalho As Shortcut = Shortcut.None)
         ' Any exception, such as a Nothing button, is swallowed and leaves the item unchanged.
         Try
             'habilita o acionamento de comando do botao do menu
@@ -487,6 +488,7 @@ AtualizaRetornosSE:
     End Sub
 
     'funcao que habilita o botão do menu
+    <System.Runtime.CompilerServices.Extension()>
     Public Sub DesbloqueiaMenu(ByRef Botao As BarItem, ByVal Atalho As Keys)
         Try
             'habilita o acionamento de comando do botao do menu
@@ -502,6 +504,7 @@ AtualizaRetornosSE:
         End Try
     End Sub
 
+    <System.Runtime.CompilerServices.Extension()>
     Public Sub DesbloqueiaMenu(ByRef Botao As BarItem, ByVal Atalho As BarShortcut)
         Try
             'habilita o acionamento de comando do botao do menu
@@ -517,6 +520,7 @@ AtualizaRetornosSE:
         End Try
     End Sub
 
+    <System.Runtime.CompilerServices.Extension()>
     Public Sub DesbloqueiaMenu(ByRef Botao As BarSubItem, ByVal Atalho As Shortcut)
         Try
             'habilita o acionamento de comando do botao do menu
@@ -534,6 +538,7 @@ AtualizaRetornosSE:
     ''' <summary>
     ''' Enabled is left as it is. DesbloqueiaMenu sets it back to True when the item is shown again.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension()>
     Public Sub BloqueiaMenu(ByRef Botao As BarItem)
         Try
             'remove o Shortcut
@@ -546,6 +551,7 @@ AtualizaRetornosSE:
         End Try
     End Sub
 
+    <System.Runtime.CompilerServices.Extension()>
     Public Sub BloqueiaMenu(ByRef Botao As BarSubItem)
         Try
             'remove o Shortcut
@@ -558,6 +564,7 @@ AtualizaRetornosSE:
         End Try
     End Sub
 
+    <System.Runtime.CompilerServices.Extension()>
     Public Sub BloqueiaMenu(ByRef Botao As BarButtonItem)
         Try
             'remove o Shortcut

@@ -11,6 +11,7 @@ Partial Public Module FuncoesDados
     Public VariavelInputPadrao As String
 
 
+    <System.Runtime.CompilerServices.Extension()>
     Public Sub DesbloqueiaMenu(ByRef Botao As DevExpress.XtraBars.BarButtonItem, ByVal Atalho As System.Windows.Forms.Shortcut)
 
         ' Failures are swallowed, so a disposed or null button leaves the menu unchanged without

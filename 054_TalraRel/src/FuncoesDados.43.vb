@@ -190,7 +190,7 @@ Partial Public Module FuncoesDados
     End Function
 
     Private Sub IniciarTransacaoTefViaDll(ByVal tef As ITef, ByVal coo As String, ByVal totalTransacao As Decimal, ByVal codigoOperacao As String)
-        Dim NovaTransacao As New TransacaoTef With {
+        Dim NovaTransacao As New BellaTo.TransacaoTef With {
             .Operacao = codigoOperacao,
             .OperadorVenda = Configuracoes.Config.ConfigUsuarioNome,
             .DataFiscal = DateTime.Now.ToShortDateString,
@@ -203,7 +203,7 @@ Partial Public Module FuncoesDados
     End Sub
 
     Private Sub IniciarTransacaoTefViaDll(ByVal tef As ITef, ByVal pagamentoTef As BellaTo.PagamentoTefDll, ByVal coo As String)
-        Dim NovaTransacao As New TransacaoTef With {
+        Dim NovaTransacao As New BellaTo.TransacaoTef With {
             .Operacao = pagamentoTef.FormaPagamento,
             .OperadorVenda = Configuracoes.Config.ConfigUsuarioNome,
             .DataFiscal = DateTime.Now.ToShortDateString,
