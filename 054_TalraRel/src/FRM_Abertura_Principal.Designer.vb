@@ -28,6 +28,7 @@ Partial Class FRM_Abertura_Principal
     Friend WithEvents dlfMenu As DevExpress.LookAndFeel.DefaultLookAndFeel
     Friend WithEvents btnTeste As System.Windows.Forms.Button
     Friend WithEvents pbxLogoBematech As System.Windows.Forms.PictureBox
+    Friend WithEvents pbxLogoPririro As System.Windows.Forms.PictureBox
     Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager
     Friend WithEvents barMenu As DevExpress.XtraBars.Bar
     Friend WithEvents cboCadastros As DevExpress.XtraBars.BarSubItem

@@ -1,6 +1,8 @@
 Partial Class FRM_Vendas_Balcao
     Inherits DevExpress.XtraEditors.XtraForm
 
+    'Exigido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
     Friend WithEvents lblAtendenteProduto As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents StiGroupLine4 As Stimulsoft.Controls.StiGroupLine
