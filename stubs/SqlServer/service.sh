@@ -36,7 +36,8 @@ if ! answers 1433; then
   rm -rf "$data/servidor" && cp -r "$(dirname "$dll")" "$data/servidor"
   # Windows paths the SQL names (backups) are taken relative to run/, as the programs see them
   mkdir -p "$here/../../run"
-  (cd "$here/../../run" && SQLSERVER_SOCKET="$sock" setsid dotnet "$data/servidor/SqlServer.dll" >>"$log" 2>&1 &)
+  # detached from this script's output, so a caller reading it to its end is not held open
+  (cd "$here/../../run" && SQLSERVER_SOCKET="$sock" setsid dotnet "$data/servidor/SqlServer.dll" &) </dev/null >>"$log" 2>&1
   for _ in $(seq 120); do answers 1433 && break; sleep 0.5; done
   answers 1433 || { echo "SQL Server stand-in did not start (see $log)" >&2; exit 1; }
 fi
