@@ -847,7 +847,7 @@ Final:
         Dim menuSat As New ElroTor.MenuSat.MenuSat(Config.ConfiguracoesSat)
         Dim retornoConsulta As ElroTor.RetornoConsultaStatusOperacional = Nothing
         menuSat.ConsultarStatusOperacional(retornoConsulta)
-        If retornoConsulta.EstadoOperacao = ElroTor.Enumerator.EstadoOperacaoEnum.OPERACIONAL Then
+        If retornoConsulta.EstadoOperacao = ElroTor.Enumerator.EstadoOperacaoEnum.Desbloqueado Then
             Config.Config_Perifericos_Serie_ECF = retornoConsulta.NumeroSerieSat
             If Not IsNothing(retornoConsulta.DataHoraUltimaComunicacaoSefaz) Then
                 Dim dataUltimaComunicacao = Convert.ToDateTime(retornoConsulta.DataHoraUltimaComunicacaoSefaz)

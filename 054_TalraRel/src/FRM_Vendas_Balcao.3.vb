@@ -195,7 +195,7 @@ Partial Public Class FRM_Vendas_Balcao
     ''' table status number of this terminal. Any exception is swallowed and skips the remaining
     ''' resets.
     ''' </summary>
-    Private Sub ZeraTela(ByVal Status As Boolean)
+    Private Sub ZeraTela(Optional ByVal Status As Boolean = True)
         Try
 
             '' CAMPO DA INTEGRAÇÃO

@@ -163,6 +163,8 @@ Partial Public Class FRM_Vendas_Balcao
         End Set
     End Property
     Private m_GuidVendaGravar As Guid
+    Private intCOO As Integer
+    Private intCCF As Integer
 
     Public Property comboDesconto As New Combo
     Dim FidelidadeWebMetodos As New FidelidadeWebClasses.FidelidadeWebMetodos(ComCLS)

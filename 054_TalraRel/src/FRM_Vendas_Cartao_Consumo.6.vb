@@ -137,7 +137,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
     ''' Only a True Verificar applies Config_Vendas_Bloquear_Enter_Mapa. The menu button passes
     ''' False, so that setting never blocks it.
     ''' </summary>
-    Private Function TelaMapaMesaCartao(ByVal Verificar As Boolean) As Boolean
+    Private Function TelaMapaMesaCartao(Optional ByVal Verificar As Boolean = True) As Boolean
         TelaMapaMesaCartao = False
         Try
 
@@ -234,7 +234,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
     ''' <summary>
     ''' When Alerta is True, the typing check and the confirmation are both skipped.
     ''' </summary>
-    Private Sub CloseFRM(ByVal Alerta As Boolean)
+    Private Sub CloseFRM(Optional ByVal Alerta As Boolean = True)
 
         Try
 

@@ -101,7 +101,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
     ''' <summary>
     ''' Opens the typed card or table. Each failing step clears the screen and returns False.
     ''' </summary>
-    Private Function EntraNaMesa(ByVal Fechamento As Boolean, ByVal Recebimento As Boolean, ByVal trataHappyHour As Boolean, Optional ByVal ModoBackGround As Boolean = False) As Boolean
+    Private Function EntraNaMesa(Optional ByVal Fechamento As Boolean = False, Optional ByVal Recebimento As Boolean = False, Optional ByVal trataHappyHour As Boolean = True, Optional ByVal ModoBackGround As Boolean = False) As Boolean
         EntraNaMesa = False
 
         Try
@@ -221,7 +221,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
     ''' Loads items, marks the sale as new or open, applies loyalty and fan-club lookups, then
     ''' totals and minimum spend.
     ''' </summary>
-    Private Function CarregaCompleto(ByVal Fechamento As Boolean, ByVal Recebimento As Boolean, ByVal trataHappyHour As Boolean) As Boolean
+    Private Function CarregaCompleto(ByVal Fechamento As Boolean, Optional ByVal Recebimento As Boolean = False, Optional ByVal trataHappyHour As Boolean = False) As Boolean
         CarregaCompleto = False
         Try
 
