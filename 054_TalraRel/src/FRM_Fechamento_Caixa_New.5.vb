@@ -497,7 +497,7 @@ ImpressaoAuditoriaErro:
                         If UsarECF.EmiteValidaZ(Config.Config_Perifericos_Modelo_ECF, Config.ConfigEstado, Util.Conversoes.Converters.CHora2(CStr(Now)), Config.ConexaoDados, Config.ConsultaNomePC, ClasseFuncoesGerais.ConfigLoja, Config.Config_Perifericos_Serie_ECF, Config.Config_Perifericos_Checar_Venda_Bruta, Config.Config_Perifericos_Imprimir_Conferencia_Produtos, Config.Config_Vendas_Regime_Especial, Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior, Config.ConexaoDadosLocal, True, Config.TerminalNumero, Config.CaixaNumero, ComCLS.comTempECF, Config.Config_Data_Movimento_ECF, Config.Config_Perifericos_Numero_ECF, Config.ConfigUsuarioNome, False, False) Then
                             ' Only a successful Z moves the fiscal movement date one day forward,
                             ' e.g. from the 10th to the 11th.
-                            Config.Config_Data_Movimento_ECF = DateAdd(DateInterval.Day, 1, Config.Config_Data_Movimento_ECF)
+                            Config.Config_Data_Movimento_ECF = DateAdd(DateInterval.Day, 1, CDate(Config.Config_Data_Movimento_ECF))
                         ElseIf UsarECF.RetornoErro <> "SEM ERRO" Then
                             MsgBox("Erro ao efetuar a redução Z !", vbCritical, Config.paf_nome)
                         End If

@@ -28,7 +28,7 @@ Public Class FRM_RelatorioComprasPrecoMedio
             txtDataFim.Enabled = False
             txtDataInicio.Enabled = False
 
-            If FuncoesDados.Licenca_Multilojas() = True Then
+            If FuncoesDados.Licenca_Multilojas = True Then
                 Call FuncoesDados.CarregaLojasRelatorios(GridControlLojas)
             Else
                 OutlookPanelLojas.Visible = False   'Sem multilojas ,guia desativada

@@ -48,7 +48,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
                     StrSQL &= "INNER JOIN" & vbCrLf
                     ' Estoque is read through a four-part name, so the server and database named
                     ' by ServidorDados and BancoDados must be reachable from ConexaoDados.
-                    StrSQL &= "    [" & ServidorDados & "].[" & BancoDados & "].dbo.Estoque E" & vbCrLf
+                    StrSQL &= "    [" & ServidorDados & "].[" & Config.BancoDados & "].dbo.Estoque E" & vbCrLf
                     StrSQL &= "ON" & vbCrLf
                     StrSQL &= "    P.[Código Produto]=E.[Código Produto] And P.[Loja]=E.[Loja]" & vbCrLf
                     StrSQL &= "WHERE " & vbCrLf
@@ -97,7 +97,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
                     StrSQL &= "FROM" & vbCrLf
                     StrSQL &= "    Produto P" & vbCrLf
                     StrSQL &= "INNER JOIN" & vbCrLf
-                    StrSQL &= "    [" & ServidorDados & "].[" & BancoDados & "].dbo.Estoque E" & vbCrLf
+                    StrSQL &= "    [" & ServidorDados & "].[" & Config.BancoDados & "].dbo.Estoque E" & vbCrLf
                     StrSQL &= "ON" & vbCrLf
                     StrSQL &= "    P.[Código Produto]=E.[Código Produto] And P.[Loja]=E.[Loja]" & vbCrLf
                     StrSQL &= "WHERE " & vbCrLf
@@ -138,7 +138,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
                     StrSQL &= "FROM" & vbCrLf
                     StrSQL &= "    Produto P" & vbCrLf
                     StrSQL &= "INNER JOIN" & vbCrLf
-                    StrSQL &= "    [" & ServidorDados & "].[" & BancoDados & "].dbo.Estoque E" & vbCrLf
+                    StrSQL &= "    [" & ServidorDados & "].[" & Config.BancoDados & "].dbo.Estoque E" & vbCrLf
                     StrSQL &= "ON" & vbCrLf
                     StrSQL &= "    P.[Código Produto]=E.[Código Produto] And P.[Loja]=E.[Loja]" & vbCrLf
                     StrSQL &= "WHERE " & vbCrLf
@@ -180,7 +180,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
                     StrSQL &= "FROM" & vbCrLf
                     StrSQL &= "    Produto P" & vbCrLf
                     StrSQL &= "INNER JOIN" & vbCrLf
-                    StrSQL &= "    [" & ServidorDados & "].[" & BancoDados & "].dbo.Estoque E" & vbCrLf
+                    StrSQL &= "    [" & ServidorDados & "].[" & Config.BancoDados & "].dbo.Estoque E" & vbCrLf
                     StrSQL &= "ON" & vbCrLf
                     StrSQL &= "    P.[Código Produto]=E.[Código Produto] And P.[Loja]=E.[Loja]" & vbCrLf
                     StrSQL &= "WHERE " & vbCrLf
@@ -221,7 +221,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
                     StrSQL &= "FROM" & vbCrLf
                     StrSQL &= "    Produto P" & vbCrLf
                     StrSQL &= "INNER JOIN" & vbCrLf
-                    StrSQL &= "    [" & ServidorDados & "].[" & BancoDados & "].dbo.Estoque E" & vbCrLf
+                    StrSQL &= "    [" & ServidorDados & "].[" & Config.BancoDados & "].dbo.Estoque E" & vbCrLf
                     StrSQL &= "ON" & vbCrLf
                     StrSQL &= "    P.[Código Produto]=E.[Código Produto] And P.[Loja]=E.[Loja]" & vbCrLf
                     StrSQL &= "WHERE " & vbCrLf
@@ -272,7 +272,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
                 StrSQL &= "FROM" & vbCrLf
                 StrSQL &= "    Produto P" & vbCrLf
                 StrSQL &= "INNER JOIN" & vbCrLf
-                StrSQL &= "    [" & ServidorDados & "].[" & BancoDados & "].dbo.Estoque E" & vbCrLf
+                StrSQL &= "    [" & ServidorDados & "].[" & Config.BancoDados & "].dbo.Estoque E" & vbCrLf
                 StrSQL &= "ON" & vbCrLf
                 StrSQL &= "    P.[Código Produto]=E.[Código Produto] And P.[Loja]=E.[Loja]" & vbCrLf
                 StrSQL &= "WHERE " & vbCrLf

@@ -108,4 +108,32 @@ Partial Public Class FRM_RelatorioVendaAliquotaEfetiva
     End Sub
 
 
+    Private Sub ImprimeProdutos()
+        If GridView2.DataRowCount = 0 Then
+            MsgBox("Não existem dados !", MsgBoxStyle.Information, Configuracoes.Config.paf_nome)
+            Exit Sub
+        End If
+        System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+        Try
+            Dim printingSystem As New DevExpress.XtraPrinting.PrintingSystem()
+            Dim link As New DevExpress.XtraPrinting.PrintableComponentLink(printingSystem)
+            link.Component = GridControl1
+            FuncoesDados.TituloRelatorio = "Venda por alíquota efetiva"
+            FuncoesDados.arzDataUmRelatorio = txtDataInicio.Text
+            FuncoesDados.arzDataDoisRelatorio = txtDataFim.Text
+            AddHandler link.CreateMarginalHeaderArea, New DevExpress.XtraPrinting.CreateAreaEventHandler(AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea)
+            FuncoesDados.Figura = PictureBox1.Image
+            link.PageHeaderFooter = Nothing
+            link.Margins.Bottom = 5
+            link.Margins.Top = 5
+            link.Margins.Right = 5
+            link.Margins.Left = 5
+            link.CreateDocument()
+            link.ShowPreviewDialog()
+        Catch ex As Exception
+            MsgBox("Erro: " & ex.Message)
+        End Try
+        System.Windows.Forms.Cursor.Current = Cursors.Default
+    End Sub
+
 End Class

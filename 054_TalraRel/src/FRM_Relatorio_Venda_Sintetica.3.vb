@@ -327,6 +327,64 @@ Partial Public Class FRM_Relatorio_Venda_Sintetica
 
     End Sub
 
+    Private Function AddColunaDataSet(ByVal Coluna As String, ByVal Tipo As Integer) As Boolean
+        Try
+            Dim Dt As New DataColumn
+            Dt.ColumnName = Coluna
+            Select Case Tipo
+                Case 1
+                    Dt.DataType = System.Type.GetType("System.Decimal")
+                Case 2
+                    Dt.DataType = System.Type.GetType("System.String")
+                Case 3
+                    Dt.DataType = System.Type.GetType("System.Boolean")
+                Case 4
+                    Dt.DataType = System.Type.GetType("System.DateTime")
+            End Select
+            Table.Columns.Add(Dt)
+            Return True
+        Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, Me, "Relatório de Vendas Sinética", False)
+        End Try
+    End Function
+
+    Private Function CriaColunaGrid(ByVal Campo As String, ByVal Coluna As String, ByVal Caption As String, ByVal HAlignmentCell As DevExpress.Utils.HorzAlignment, ByVal HAlignmentHeader As DevExpress.Utils.HorzAlignment, ByVal ReadyyOnly As Boolean, ByVal AllowMove As Boolean, ByVal AllowSort As DevExpress.Utils.DefaultBoolean, ByVal AllowEdit As Boolean, ByVal AllowFocus As Boolean, ByVal AllowFilter As Boolean, ByVal AllowGroup As DevExpress.Utils.DefaultBoolean, ByVal FormatType As DevExpress.Utils.FormatType, ByVal FormatString As String, ByVal Tamanho As Integer, ByVal GroupIndex As Integer, ByVal SummaryType As DevExpress.Data.SummaryItemType) As Boolean
+        Try
+            Dim NewColumn As DevExpress.XtraGrid.Columns.GridColumn = Me.GridView2.Columns.Add
+            NewColumn.FieldName = Campo
+            NewColumn.Name = Coluna
+            NewColumn.Caption = Caption
+            NewColumn.AppearanceCell.Options.UseTextOptions = True
+            NewColumn.AppearanceCell.TextOptions.HAlignment = HAlignmentCell
+            NewColumn.AppearanceHeader.Options.UseTextOptions = True
+            NewColumn.AppearanceHeader.TextOptions.HAlignment = HAlignmentHeader
+            NewColumn.OptionsColumn.ReadOnly = ReadyyOnly
+            NewColumn.OptionsColumn.AllowMove = AllowMove
+            NewColumn.OptionsColumn.AllowSort = AllowSort
+            NewColumn.OptionsColumn.AllowEdit = AllowEdit
+            NewColumn.OptionsColumn.AllowFocus = AllowFocus
+            NewColumn.OptionsFilter.AllowFilter = AllowFilter
+            NewColumn.OptionsColumn.AllowGroup = AllowGroup
+            NewColumn.DisplayFormat.FormatType = FormatType
+            NewColumn.DisplayFormat.FormatString = FormatString
+            NewColumn.GroupIndex = GroupIndex
+            NewColumn.Width = Tamanho
+            NewColumn.Visible = True
+            NewColumn.SummaryItem.SummaryType = SummaryType
+            NewColumn.SummaryItem.FieldName = Campo
+            NewColumn.SummaryItem.DisplayFormat = "{0:n2}"
+            Return True
+        Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, Me, "Relatório de Vendas Sinética", False)
+        End Try
+    End Function
+
+    Private Sub EscreverLinhaRelatorio(gr As DevExpress.XtraPrinting.BrickGraphics, texto As String, fonte As Font, ByRef y As Integer)
+        gr.Font = fonte
+        gr.DrawString(texto, Color.Black, (New RectangleF(0, y, gr.ClientPageSize.Width, gr.Font.Height)), DevExpress.XtraPrinting.BorderSide.None)
+        y = y + gr.Font.Height
+    End Sub
+
 #End Region
 
 End Class

@@ -301,7 +301,7 @@ Public Class FRM_Visualiza_Caixas
             ' With no rows, the function exits with the default False before the wait cursor is
             ' set.
             If GridView1.DataRowCount = 0 Then
-                MontaMsgBox("Lista sem dados para ser impresso!", MsgTipo.Exclamation, Config.paf_nome)
+                MontaMsgBox("Lista sem dados para ser impresso!", RenroNex.MsgTipo.Exclamation, Config.paf_nome)
                 Exit Function
             End If
             Me.Cursor = Cursors.WaitCursor
@@ -415,7 +415,7 @@ Public Class FRM_Visualiza_Caixas
             'Valida o corte
             If AuxMontaCorteArquivoImpresso = "1" Then
                 If ComCLS.ProcuraCampos1("Corte Parcial", Config.ConexaoDados, "ImpressoraCaracteres " & Formata_Texto_Dados(ComCLS.MontaModeloArquivoImpressao(arq, CaixaImpressora, TerminalImpressora)), False) = False Then
-                    MontaMsgBox("Erro ao carregar o caracter de corte!", MsgTipo.Erro, Config.paf_nome)
+                    MontaMsgBox("Erro ao carregar o caracter de corte!", RenroNex.MsgTipo.Erro, Config.paf_nome)
                     Exit Function
                 Else
                     Arquivo1 = ComCLS.Retorno1
@@ -445,19 +445,19 @@ Public Class FRM_Visualiza_Caixas
                 End If
                 'Grava Arquivo em impresso no diretório.
                 If Util.FileIO.Grava_Arquivo_Texto(AuxMontaDestinoArquivosImpresso, AuxMontaCabecalhoArquivoImpresso & Output & AuxMontaModeloArquivoImpressao) = False Then
-                    MontaMsgBox("Erro ao tentar imprimir no computador: " & AuxEndGravaArquivoImpresso & Chr(13) & MENSAGEM_ERRO, MsgTipo.Erro, Config.paf_nome)
+                    MontaMsgBox("Erro ao tentar imprimir no computador: " & AuxEndGravaArquivoImpresso & Chr(13) & MENSAGEM_ERRO, RenroNex.MsgTipo.Erro, Config.paf_nome)
                     Exit Function
                 End If
             Else
                 Output = ComCLS.ExpandidoECF(Config.Config_Perifericos_Modelo_ECF, Output, ComCLS.Expandido, ComCLS.Normal, "C:\ms\misterchefnet\misterchefnet.ini", "")
                 If UsarECF.ImprimeRelatorioGerencialECF(Config.Config_Perifericos_Modelo_ECF, " " & ComCLS.PulaLinhaImpressao & Output, "Gerenciais", Config.ConfigEstado, ComCLS.comTempECF, Config.Config_Perifericos_Serie_ECF, Config.ConexaoDadosLocal, Config.Config_Data_Movimento_ECF, Config.CaixaNumero, ClasseFuncoesGerais.ConfigLoja, Config.Config_Perifericos_Numero_ECF, True, ComCLS.Verifica_GECF_Remoto, True, "") = False Then
-                    MontaMsgBox("Erro ao imprimir no ECF!", MsgTipo.Erro, "ECF")
+                    MontaMsgBox("Erro ao imprimir no ECF!", RenroNex.MsgTipo.Erro, "ECF")
                     Exit Function
                 End If
             End If
             ' This pauses the UI thread for one second before the confirmation message is shown.
             System.Threading.Thread.Sleep(1000)
-            MontaMsgBox("Impresso OK!", MsgTipo.Information, Config.paf_nome)
+            MontaMsgBox("Impresso OK!", RenroNex.MsgTipo.Information, Config.paf_nome)
             retorno = True
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
