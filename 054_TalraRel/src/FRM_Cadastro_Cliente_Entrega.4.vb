@@ -66,7 +66,7 @@ Partial Public Class FRM_Cadastro_Cliente_Entrega
                 If ComCLS.Retorno11 <> "01/01/1900" And ComCLS.Retorno11 <> "" Then
                     Dim dtNascimento As Date = Convert.ToDateTime(ComCLS.Retorno11)
                     cbMes.SelectedIndex = Month(dtNascimento)
-                    cbDia.SelectedIndex = Day(dtNascimento)
+                    cbDia.SelectedIndex = DateAndTime.Day(dtNascimento)
                     cbAno.SelectedIndex = cbAno.FindStringExact(Convert.ToString(Year(dtNascimento)))
                 End If
                 If CBoolMister(ComCLS.Retorno13) Then

@@ -420,7 +420,7 @@ Partial Public Class FRM_Cadastro_Clientes
             If Not txtCodigoCliente.Text = "" Then
                 ' The store is passed along with the code so the history is looked up for that
                 ' store.
-                ClassesMisterChefNet.FuncoesDados.TelaHistoricoCliente(txtCodigoCliente.Text, txtLoja.Text)
+                FuncoesDados.TelaHistoricoCliente(txtCodigoCliente.Text, txtLoja.Text)
             Else
                 MsgBox("Escolha um cliente para abrir o histórico !", MsgBoxStyle.Information, Config.paf_nome)
             End If

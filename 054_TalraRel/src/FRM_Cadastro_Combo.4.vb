@@ -356,6 +356,79 @@ Partial Public Class FRM_Cadastro_Combo
             MontaInsertErro(ex.Message)
         End Try
     End Sub
+    Private Sub AnteriorRegistro()
+        Try
+            If GridView2.RowCount = 0 Then Exit Sub
+            ' Stops at the first row instead of wrapping.
+            If GridView2.GetSelectedRows()(0) = 0 Then Exit Sub
+            Row = GridView2.GetSelectedRows()(0)
+            SelecionaRegistro(crtNumero(GridView2.GetRowCellDisplayText(Row - 1, "Codigo")))
+            GridView2.FocusedRowHandle = Row - 1
+        Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub ProximoRegistro()
+        Try
+            If GridView2.RowCount = 0 Then Exit Sub
+            ' Stops at the last row instead of wrapping.
+            If GridView2.GetSelectedRows()(0) + 1 = GridView2.RowCount Then Exit Sub
+            Row = GridView2.GetSelectedRows()(0)
+            Dim NRegistro As String = GridView2.GetRowCellDisplayText(Row + 1, "Codigo")
+            If NRegistro = "" Then Exit Sub
+            SelecionaRegistro(crtNumero(NRegistro))
+            GridView2.FocusedRowHandle = Row + 1
+        Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
+        End Try
+    End Sub
+
+    Private Function BotaoGravar() As Boolean
+        BotaoGravar = False
+        Try
+            If txtCodigo.Text = "" Then
+                MontaMsgBox("Nenhum registro selecionado!", 2, Config.paf_nome)
+                Exit Function
+            ElseIf Not Gravar Then
+                MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                Exit Function
+            End If
+            If Not VerificaCamposObrigatorio() Then Exit Function
+            If Not UpdateRegistro() Then Exit Function
+            ' Web mode does not reload the list; it clears the grid instead.
+            If Not Config.TemWEB Then
+                ModoCarregamentoGrade()
+            Else
+                Me.GridControl2.DataSource = Nothing
+            End If
+            txtBuscaRapida.Focus()
+            BotaoGravar = True
+        Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The copies made by ComboProduto_Copiar_Combo_Lojas keep the combo's code, so that code is
+    ''' deleted in each store chosen for replication.
+    ''' </summary>
+    Private Sub ReplicarExclusaoComboPorLojas()
+        Try
+            Dim dtsLojas As DataSet = FuncoesDados.ValidacoesMultilojasRetornaLojas(Me, False)
+            If dtsLojas Is Nothing OrElse dtsLojas.Tables(0).Rows.Count = 0 Then Exit Sub
+            For Each drLoja As DataRow In dtsLojas.Tables(0).Rows
+                InserirAtualizaRegistro(ConexaoFuncoesDados, "Execute ComboProduto_Delete_Registro " & crtNumero(txtCodigo.Text) & "," & crtNumero(drLoja("Código Loja")), Config.TemWEB)
+            Next
+        Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
+        End Try
+    End Sub
+
     Private Function BotaoExcluir() As Boolean
         BotaoExcluir = False
         Try

@@ -38,7 +38,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
                 ' today when the due date is empty.
                 DataProximoMes = DateAdd(DateInterval.Month, 1, Now)
             Else
-                DataProximoMes = DateAdd(DateInterval.Month, 1, txtDataVcto.Text)
+                DataProximoMes = DateAdd(DateInterval.Month, 1, CDate(txtDataVcto.Text))
             End If
 
             dsMultiploPgto = New DataSet
@@ -53,7 +53,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
             AdicionaColuna(dt, "Documento", 2)
             AdicionaColuna(dt, "Histórico", 2)
             dsMultiploPgto.Tables.Add(dt)
-            For f = 1 To ComCLS.RespostaInputBox
+            For f = 1 To CInt(ComCLS.RespostaInputBox)
                 addRowList(DataProximoMes, C_moneyCampo(txtValor.Text), txtDocumento.Text, txtHistorico.Text, DataAgora)
                 ' Each instalment is one month after the previous one, and DateAdd clamps to the
                 ' month's last day. For example, 31 Jan gives 28 Feb (29 in a leap year), and the

@@ -540,7 +540,7 @@ Public Class FRM_Cadastro_Modelo_Loja
 
             Dim Sql As String
             Sql = "Execute Modelo_Loja_Delete " & Formata_Texto_Dados(txtCodigo.Text)
-            If Not DeletaRegistro(Config.ConexaoDados, Sql, Config.TemWEB) Then
+            If Not ComCLS.DeletaRegistro(Config.ConexaoDados, Sql, Config.TemWEB) Then
                 BotaoExcluir = False
                 Exit Function
             End If

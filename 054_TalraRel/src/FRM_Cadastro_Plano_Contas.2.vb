@@ -313,7 +313,7 @@ Partial Public Class FRM_Cadastro_Plano_Contas
             sql = sql & "," & crtNumero(txtEsperado.Text)
             sql = sql & "," & crtTexto(cbGrupoDRE.Text)
 
-            If Not Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, sql, Config.TemWEB, True, False) Then
+            If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, sql, Config.TemWEB, True, False) Then
                 Return False
                 Exit Function
             End If

@@ -271,8 +271,8 @@ GeraSQL:
             ConexaoFot = New SqlConnection(Config.ConexaoDadosFotos)
             Dim ret As Integer
             ConexaoFot.Open()
-            ProcuraCampoBD1("Código Cliente", Config.ConexaoDados, "SELECT [Código Cliente] FROM CLIENTES WHERE [Nome Cliente] ='" & Replace(txtNome.Text, "'", "''") & "'AND LOJA=" & ComCLS.ConfigLojaPadrao, False, True)
-            ret = Retorno1
+            ComCLS.ProcuraCampoBD1("Código Cliente", Config.ConexaoDados, "SELECT [Código Cliente] FROM CLIENTES WHERE [Nome Cliente] ='" & Replace(txtNome.Text, "'", "''") & "'AND LOJA=" & ComCLS.ConfigLojaPadrao, False, True)
+            ret = ComCLS.Retorno1
             Dim cmd As New SqlCommand("SELECT FOTO FROM DBO.FOTOS WHERE [CÓDIGO CLIENTE]=" & ret, ConexaoFot)
             Dim const_foto As SqlDataReader = cmd.ExecuteReader()
 

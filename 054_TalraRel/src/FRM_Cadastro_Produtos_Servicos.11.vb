@@ -230,7 +230,7 @@ fim:
 
             ' Defaults are filled and evento runs before ValidaCampo, so validation sees the
             ' filled values. Any failure returns False.
-            If Not PreencheCampoNulo() Then : Exit Function : Else : evento() : End If
+            If Not PreencheCampoNulo() Then : Exit Function : Else : Formulario.evento() : End If
             If Not ValidaCampo() Then : Exit Function : End If
 
             'muda as ordens se mudar de subgrupo
@@ -340,7 +340,7 @@ fim:
 
             ' If the stored procedure fails, nothing is replicated to other stores and the grid is
             ' left as it was.
-            If Not ComCLS.DeletaRegistro(ConexaoFuncoesDados, "Execute Produtos_Delete_Registro " & banco(Me.txtCodigoProduto.Text, False) & "," & banco(ClasseFuncoesGerais.ConfigLoja, False), Config.TemWEB) Then : GoTo fim : End If
+            If Not ComCLS.DeletaRegistro(ConexaoFuncoesDados, "Execute Produtos_Delete_Registro " & Numero.banco(Me.txtCodigoProduto.Text, False) & "," & Numero.banco(ClasseFuncoesGerais.ConfigLoja, False), Config.TemWEB) Then : GoTo fim : End If
 
             If Licenca_Multilojas Then
                 Dim MultilojasEscolheLoja As Boolean = False

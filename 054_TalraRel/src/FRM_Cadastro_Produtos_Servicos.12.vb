@@ -31,17 +31,17 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Consulta += "   SUM(QTDEREG) QTDEREG "
             Consulta += "FROM "
             Consulta += "( "
-            Consulta += "   SELECT COUNT(DISTINCT [CÓDIGO ITEM]) QTDEREG FROM [ECF ITEM LOG] WHERE [nº Loja] = " & banco(loja) & " AND [CÓDIGO ITEM] = " & banco(codigo)
+            Consulta += "   SELECT COUNT(DISTINCT [CÓDIGO ITEM]) QTDEREG FROM [ECF ITEM LOG] WHERE [nº Loja] = " & Numero.banco(loja) & " AND [CÓDIGO ITEM] = " & Numero.banco(codigo)
             Consulta += "   UNION ALL  "
-            Consulta += "   SELECT COUNT(DISTINCT [CÓDIGO PRODUTO]) QTDEREG FROM INVENTARIO WHERE [Loja] = " & banco(loja) & " AND [CÓDIGO PRODUTO] = " & banco(codigo)
+            Consulta += "   SELECT COUNT(DISTINCT [CÓDIGO PRODUTO]) QTDEREG FROM INVENTARIO WHERE [Loja] = " & Numero.banco(loja) & " AND [CÓDIGO PRODUTO] = " & Numero.banco(codigo)
             Consulta += "   UNION ALL  "
-            Consulta += "   SELECT COUNT(DISTINCT [CÓDIGO PRODUTO]) QTDEREG FROM MOVIMENTAÇÃO WHERE [Loja Cliente] = " & banco(loja) & " AND [CÓDIGO PRODUTO] = " & banco(codigo)
+            Consulta += "   SELECT COUNT(DISTINCT [CÓDIGO PRODUTO]) QTDEREG FROM MOVIMENTAÇÃO WHERE [Loja Cliente] = " & Numero.banco(loja) & " AND [CÓDIGO PRODUTO] = " & Numero.banco(codigo)
             Consulta += "   UNION ALL  "
-            Consulta += "   SELECT COUNT(DISTINCT [CÓDIGO PRODUTO]) QTDEREG FROM [PEDIDOS CANCELADOS] WHERE [Loja] = " & banco(loja) & " AND [CÓDIGO PRODUTO] = " & banco(codigo)
+            Consulta += "   SELECT COUNT(DISTINCT [CÓDIGO PRODUTO]) QTDEREG FROM [PEDIDOS CANCELADOS] WHERE [Loja] = " & Numero.banco(loja) & " AND [CÓDIGO PRODUTO] = " & Numero.banco(codigo)
             Consulta += "   UNION ALL  "
-            Consulta += "   SELECT COUNT(DISTINCT [CÓDIGO PRODUTO]) QTDEREG FROM [PEDIDOS COMPRAS ENTREGUES] WHERE [Loja] = " & banco(loja) & " AND [CÓDIGO PRODUTO] = " & banco(codigo)
+            Consulta += "   SELECT COUNT(DISTINCT [CÓDIGO PRODUTO]) QTDEREG FROM [PEDIDOS COMPRAS ENTREGUES] WHERE [Loja] = " & Numero.banco(loja) & " AND [CÓDIGO PRODUTO] = " & Numero.banco(codigo)
             Consulta += "   UNION ALL  "
-            Consulta += "   SELECT COUNT(DISTINCT [CÓDIGO PRODUTO]) QTDEREG FROM [TRANSFERENCIA ESTOQUES] WHERE [Loja] = " & banco(loja) & " AND [CÓDIGO PRODUTO] = " & banco(codigo)
+            Consulta += "   SELECT COUNT(DISTINCT [CÓDIGO PRODUTO]) QTDEREG FROM [TRANSFERENCIA ESTOQUES] WHERE [Loja] = " & Numero.banco(loja) & " AND [CÓDIGO PRODUTO] = " & Numero.banco(codigo)
             Consulta += ") "
             Consulta += "AS TMP "
 
@@ -68,7 +68,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             ' A product with no movements still counts as existing when it has a PRODUTO row for
             ' this store.
-            Consulta = "SELECT COUNT(DISTINCT [CÓDIGO PRODUTO]) QTDEREG FROM PRODUTO WHERE [LOJA] = " & banco(loja) & " AND [CÓDIGO PRODUTO] = " & banco(codigo)
+            Consulta = "SELECT COUNT(DISTINCT [CÓDIGO PRODUTO]) QTDEREG FROM PRODUTO WHERE [LOJA] = " & Numero.banco(loja) & " AND [CÓDIGO PRODUTO] = " & Numero.banco(codigo)
 
             If RetornaConsulta(Dst, Config.ConexaoDados, Consulta) = False Then Return False
 

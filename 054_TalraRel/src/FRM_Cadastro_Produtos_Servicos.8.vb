@@ -15,7 +15,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
     'Rotinas de Cadastro de Produtos - Serviços
 
     'Seleciona Registro
-    Private Function SelecionaRegistro(ByVal Codigo As String, ByVal TemGUID As Boolean) As Boolean
+    Private Function SelecionaRegistro(ByVal Codigo As String, Optional ByVal TemGUID As Boolean = False) As Boolean
         ' Loads product Codigo for the configured store into the form and returns True only when
         ' the whole load completes. The record and grid queries use the Codigo argument as given.
         ' The auxiliary stock and marketing lookups use txtCodigoProduto instead.

@@ -484,6 +484,14 @@ Partial Public Class FRM_Cadastro_Tipo_Nota_CFOP
     End Sub
 
     ''' <summary>
+    ''' The NF-e purposes (finNFe) a note type can carry, as FRM_Cadastro_CFOP offers them.
+    ''' </summary>
+    Public Enum FinalidadeNFeEnum
+        <Description("1-NFe Normal")> Normal = 1
+        <Description("4-NFe Devolução/Retorno")> DevolucaoRetorno = 4
+    End Enum
+
+    ''' <summary>
     ''' Returns one entry per declared enum value, paired with its description. A null type gives an
     ''' empty list.
     ''' </summary>

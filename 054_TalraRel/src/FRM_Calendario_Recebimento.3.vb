@@ -175,7 +175,7 @@ Partial Public Class FRM_Calendario_Recebimento
 
     End Sub
 
-    Private Function FiltraGrade(ByVal ExibirMsg As Boolean) As Boolean
+    Private Function FiltraGrade(Optional ByVal ExibirMsg As Boolean = False) As Boolean
 
         Dim Sql As String
         Dim Dt1 As String, Dt2 As String

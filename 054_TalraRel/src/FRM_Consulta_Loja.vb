@@ -69,7 +69,7 @@ Public Class FRM_Consulta_Loja
             Buscar(True)
             res = True
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Me, ex.Message, True)
+            ComCLS.cErro.GravaLogErro(ex, Me, ex.Message, True)
         End Try
         Return res
     End Function
@@ -92,7 +92,7 @@ Public Class FRM_Consulta_Loja
 
             End If
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Me, ex.Message, True)
+            ComCLS.cErro.GravaLogErro(ex, Me, ex.Message, True)
         End Try
     End Sub
 
@@ -175,7 +175,7 @@ Public Class FRM_Consulta_Loja
 
             Me.Close()
         Catch ex As Exception
-            cErro.GravaLogErro(ex, Me, ex.Message, True)
+            ComCLS.cErro.GravaLogErro(ex, Me, ex.Message, True)
         End Try
 
     End Sub

@@ -193,7 +193,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
                 arzDefaultMSG = arzDefaultMSG & ComCLS.Normal & "Cliente: " & crtTextoFixo(arzCodigoCliente & " - " & arzNomeCliente, 26, 1) & vbCrLf
                 Do While arzCodigoCliente = rsMsg.Tables(0).Rows(I).Item("Código Cliente")
                     arzData = rsMsg.Tables(0).Rows(I).Item("Data Caixa")
-                    arzDefaultMSG = arzDefaultMSG & ComCLS.Normal & "  Data: " & CDate2(arzData, False) & vbCrLf
+                    arzDefaultMSG = arzDefaultMSG & ComCLS.Normal & "  Data: " & Util.Conversoes.Converters.CDate2(arzData, False) & vbCrLf
                     i1 = 0
 
                     Do While arzData = rsMsg.Tables(0).Rows(I).Item("Data Caixa") And arzCodigoCliente = rsMsg.Tables(0).Rows(I).Item("Código Cliente")

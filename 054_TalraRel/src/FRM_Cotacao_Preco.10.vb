@@ -239,7 +239,7 @@ Partial Public Class FRM_Cotacao_Preco
     ''' The flags ExibeForn1 to ExibeForn4 map to the columns Fornecedor1 to Fornecedor4. An error
     ''' here is swallowed, so a missing column leaves every later column unchanged.
     ''' </summary>
-    Private Sub EscondeExibeColunasImpressao(ByVal ExibeForn As Boolean, ByVal ExibeForn1 As Boolean, ByVal ExibeForn2 As Boolean, ByVal ExibeForn3 As Boolean, ByVal ExibeForn4 As Boolean, ByVal ExibeSugestao As Boolean, ByVal ColunaLoja As String, ByVal ExibeColunaLoja As Boolean, ByVal ExibePagamento As Boolean, ByVal ExibeEntrega As Boolean, ByVal ExibePreco As Boolean)
+    Private Sub EscondeExibeColunasImpressao(ByVal ExibeForn As Boolean, ByVal ExibeForn1 As Boolean, ByVal ExibeForn2 As Boolean, ByVal ExibeForn3 As Boolean, ByVal ExibeForn4 As Boolean, ByVal ExibeSugestao As Boolean, Optional ByVal ColunaLoja As String = "", Optional ByVal ExibeColunaLoja As Boolean = False, Optional ByVal ExibePagamento As Boolean = True, Optional ByVal ExibeEntrega As Boolean = True, Optional ByVal ExibePreco As Boolean = True)
         Try
             GridView2.Columns.Item("Fornecedor").Visible = ExibeForn
             ' In a simple quote the Fornecedor1 column keeps whatever visibility it already had.

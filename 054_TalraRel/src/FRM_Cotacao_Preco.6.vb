@@ -55,8 +55,8 @@ Partial Public Class FRM_Cotacao_Preco
         Try
             Dim Existe As Boolean
 
-            DataSet_Fornecedores = New Data.DataSet
-            DataTable_Fornecedores = New Data.DataTable
+            DataSet_Fornecedores = New System.Data.DataSet
+            DataTable_Fornecedores = New System.Data.DataTable
 
             DataSet_Fornecedores.Tables.Clear()
             DataTable_Fornecedores.TableName = "Tabela"

@@ -138,7 +138,7 @@ Partial Public Class FRM_Entrada_Compras
             ' #### #### #### PREENCHE OS CAMPOS DO XML NO DE ENTRADA 
             If PreencheCamposNFe(myFile) Then
                 ' #### #### #### GERANDO ARQUIVO NA PASTA NF RECEBIDAS
-                pasta = doca_recebimento & "\" & Left(ComCLS.ReplaceCaracteresInvalidos(txtFornecedor.Text), 30) & " - NF" & txtNumeroNotaFiscal.Text & ".xml"
+                pasta = doca_recebimento & "\" & Strings.Left(ComCLS.ReplaceCaracteresInvalidos(txtFornecedor.Text), 30) & " - NF" & txtNumeroNotaFiscal.Text & ".xml"
                 ' A second import of the same supplier and invoice number replaces the earlier
                 ' filed copy.
                 If System.IO.File.Exists(pasta) Then System.IO.File.Delete(pasta)

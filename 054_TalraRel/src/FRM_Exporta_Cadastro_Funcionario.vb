@@ -202,7 +202,7 @@ Public Class FRM_Exporta_Cadastro_Funcionario
     Private Function ExportaFuncionario() As Boolean
         ' FTP parameters are loaded before the Try. An exception here reaches only the empty Catch
         ' of the menu handler.
-        Dim UsarFTP As New FTP
+        Dim UsarFTP As New ClassesMisterChefNet.FTP
         'SETA OS PARAMETROS DO FTP
         UsarFTP.ParametroFTP()
 

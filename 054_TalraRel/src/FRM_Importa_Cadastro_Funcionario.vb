@@ -230,7 +230,7 @@ Public Class FRM_Importa_Cadastro_Funcionario
             ' insert, and it removes rows only for ConfigLoja. Even a file with no rows clears
             ' this store's employees. An exception during the loop leaves only the rows inserted
             ' so far.
-            If Not ComCLS.DeletaRegistro(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "DELETE FROM [Funcionários] WHERE Loja = " & ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja(), False) Then
+            If Not ComCLS.DeletaRegistro(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "DELETE FROM [Funcionários] WHERE Loja = " & ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja, False) Then
                 Exit Function
             End If
 
@@ -304,7 +304,7 @@ Public Class FRM_Importa_Cadastro_Funcionario
             Dim Tam As Long = Ext_DadosCls.Tables(0).Rows.Count
             Dim I As Long = 0
 
-            If Not ComCLS.DeletaRegistro(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "DELETE FROM [Funcionários Acesso] WHERE Loja = " & ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja(), False) Then
+            If Not ComCLS.DeletaRegistro(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "DELETE FROM [Funcionários Acesso] WHERE Loja = " & ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja, False) Then
                 Exit Function
             End If
 
@@ -374,7 +374,7 @@ Public Class FRM_Importa_Cadastro_Funcionario
             ' As with the other tables, this store's links are cleared before the rows from the
             ' file are inserted. The inserts take each row's own loja value rather than
             ' ConfigLoja.
-            If Not ComCLS.DeletaRegistro(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "DELETE FROM [LOJA_USUARIO] WHERE Loja = " & ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja(), False) Then
+            If Not ComCLS.DeletaRegistro(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "DELETE FROM [LOJA_USUARIO] WHERE Loja = " & ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja, False) Then
                 Exit Function
             End If
 

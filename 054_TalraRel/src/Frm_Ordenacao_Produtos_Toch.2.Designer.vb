@@ -29,6 +29,14 @@ Partial Class Frm_Ordenacao_Produtos_Toch
 
     End Sub
 
+    ''' <summary>
+    ''' The 800x600 layout builds the same controls as InitializeComponent; IniciarTela800x600 then
+    ''' moves and resizes them for the smaller screen.
+    ''' </summary>
+    Private Sub InitializeComponent800x600()
+        InitializeComponent()
+    End Sub
+
     Private Sub IniciarTela800x600()
         Me.Size = New System.Drawing.Size(800, 600)
         PnProdutos.Size = New System.Drawing.Size(800, 600)

@@ -23,12 +23,12 @@ Public Class frmEscolhaImpressao
     Private _Escolha As TipoImpressaoPedidoVenda
 
     Private Sub btnImpressoraNaoFiscal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImpressoraNaoFiscal.Click
-        Escolha = TipoImpressaoPedidoVenda.impressora
+        Escolha = TipoImpressaoPedidoVenda.ImprimirNaoFiscal
         Close()
     End Sub
 
     Private Sub btnImpressaoA4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImpressaoA4.Click
-        Escolha = TipoImpressaoPedidoVenda.A4
+        Escolha = TipoImpressaoPedidoVenda.ImprimirA4
         Close()
     End Sub
 
