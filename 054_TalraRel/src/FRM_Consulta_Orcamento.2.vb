@@ -177,4 +177,84 @@ Partial Public Class FRM_Consulta_Orcamento
     Private Sub GridOrcamentos_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GridOrcamentos.KeyPress
 
     End Sub
+
+    Public ReadOnly Property OrcamentoSelecionado() As Orcamento
+        Get
+            Return _OrcamentoSelecionado
+        End Get
+    End Property
+
+    Private Sub btnMenuVisualizar_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuVisualizar.ItemClick
+        Try
+            If GridOrcamentos.FocusedRowHandle < 0 Then
+                MsgBox("Selecione um orçamento!", MsgBoxStyle.Exclamation, Config.paf_nome)
+                Exit Sub
+            End If
+            Dim linha As Integer = GridOrcamentos.FocusedRowHandle
+            _OrcamentoSelecionado = ObterOrcamento(Integer.Parse(GridOrcamentos.GetRowCellDisplayText(linha, "ID_ORCAMENTO")), Integer.Parse(GridOrcamentos.GetRowCellDisplayText(linha, "Código Loja")))
+            If Not _OrcamentoSelecionado Is Nothing Then
+                Me.Close()
+            Else
+                MsgBox("Orçamento não encontrado!", MsgBoxStyle.Information, Config.paf_nome)
+            End If
+        Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Builds the quote document from its items: imprimir sends it to the printer, otherwise it
+    ''' opens in the preview, from which it is sent by e-mail.
+    ''' </summary>
+    Public Sub GerarRelatorio(ByVal imprimir As Boolean, ByVal idOrcamento As Integer, ByVal codigoLoja As Integer)
+        Try
+            _OrcamentoRelatorio = ObterOrcamento(idOrcamento, codigoLoja)
+            If _OrcamentoRelatorio Is Nothing Then
+                MsgBox("Orçamento não encontrado!", MsgBoxStyle.Information, Config.paf_nome)
+                Exit Sub
+            End If
+            gridItens.DataSource = _OrcamentoRelatorio.Itens
+
+            Cursor.Current = Cursors.WaitCursor
+            Dim link As New PrintableComponentLink(New PrintingSystem)
+            link.Component = gridItens
+            AddHandler link.CreateReportHeaderArea, AddressOf Orcamento_CreateReportHeaderArea
+            AddHandler link.CreateReportFooterArea, AddressOf Orcamento_CreateReportFooterArea
+            link.CreateDocument()
+            If imprimir Then
+                link.PrintDlg()
+            Else
+                link.ShowPreviewDialog()
+            End If
+        Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
+        End Try
+    End Sub
+
+    Private Sub Orcamento_CreateReportHeaderArea(ByVal sender As Object, ByVal e As DevExpress.XtraPrinting.CreateAreaEventArgs)
+        Dim currentY As Integer = 0
+        Dim font As New Font("Courier New", 8, FontStyle.Regular)
+        Dim font_bold As New Font("Courier New", 8, FontStyle.Bold)
+        EscreverLinha(e.Graph, "ORÇAMENTO Nº " & _OrcamentoRelatorio.Numero, font_bold, currentY)
+        EscreverLinha(e.Graph, "Denominação: " & Config.ConfigProprietarioLicenca & "  CNPJ: " & Config.ConfigCNPJ, font, currentY)
+        EscreverLinha(e.Graph, "Cliente: " & _OrcamentoRelatorio.NomeCliente & "  CPF/CNPJ: " & _OrcamentoRelatorio.DocumentoCliente, font, currentY)
+        EscreverLinha(e.Graph, "Data: " & _OrcamentoRelatorio.DataCadastro.ToShortDateString, font, currentY)
+        EscreverLinha(e.Graph, New String("-"c, 101), font_bold, currentY)
+    End Sub
+
+    Private Sub Orcamento_CreateReportFooterArea(ByVal sender As Object, ByVal e As DevExpress.XtraPrinting.CreateAreaEventArgs)
+        Dim currentY As Integer = 0
+        Dim font_bold As New Font("Courier New", 8, FontStyle.Bold)
+        EscreverLinha(e.Graph, New String("-"c, 35), font_bold, currentY)
+        EscreverLinha(e.Graph, "Subtotal:".PadRight(15, " "c) & _OrcamentoRelatorio.SubTotal.ToString("N2").PadLeft(20, " "c), font_bold, currentY)
+        EscreverLinha(e.Graph, "Desconto:".PadRight(15, " "c) & _OrcamentoRelatorio.Desconto.ToString("N2").PadLeft(20, " "c), font_bold, currentY)
+        EscreverLinha(e.Graph, "Entrega:".PadRight(15, " "c) & _OrcamentoRelatorio.ValorEntrega.ToString("N2").PadLeft(20, " "c), font_bold, currentY)
+        EscreverLinha(e.Graph, "Total:".PadRight(15, " "c) & _OrcamentoRelatorio.Total.ToString("N2").PadLeft(20, " "c), font_bold, currentY)
+    End Sub
+
+    Private Sub EscreverLinha(ByVal gr As BrickGraphics, ByVal texto As String, ByVal fonte As Font, ByRef y As Integer)
+        gr.Font = fonte
+        gr.DrawString(texto, Color.Black, New RectangleF(0, y, gr.ClientPageSize.Width, gr.Font.Height), BorderSide.None)
+        y = y + gr.Font.Height
+    End Sub
 End Class

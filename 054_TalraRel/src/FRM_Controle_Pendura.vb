@@ -282,7 +282,7 @@ Partial Public Class FRM_Controle_Pendura
                                        & Formata_Texto_Dados(TextoPesquisa_2) & "," _
                                        & Formata_Numerico_Dados(UsarCls.ConfigLoja)
 
-            DsData = RetornaDataSet(ConexaoDados, TmpSql, TemWeb, True)
+            DsData = UsarCls.RetornaDataSet(ConexaoDados, TmpSql, TemWeb, True)
 
 
             ' No match returns False, so the caller does not move focus on, and focus goes back to

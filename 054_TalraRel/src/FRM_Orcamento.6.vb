@@ -114,7 +114,7 @@ Partial Public Class FRM_Orcamento
             ' Pending messages are processed so the new status is painted before the cash drawer
             ' is opened.
             Application.DoEvents()
-            GavetaDinheito()
+            GavetaDinheito(False)
             Call ControleGaveta()
 
         Catch ex As Exception
@@ -183,7 +183,7 @@ Partial Public Class FRM_Orcamento
             End If
 
             txtInputDado.Enabled = False
-            TelaVisualizaCupons(Tela)
+            TelaVisualizaCupons(Tela, True)
             Return True
 
         Catch ex As Exception
@@ -231,7 +231,7 @@ Partial Public Class FRM_Orcamento
                 Exit Sub
             End If
 
-            TelaReimprimeFechamentosCaixas()
+            TelaReimprimeFechamentosCaixas(True)
             LimpaeFoco(txtInputDado)
 
         Catch ex As Exception

@@ -44,7 +44,7 @@ Partial Public Class FRM_Pagamento
             ' one only when a stored GUID is found below.
             If (Config.MODO_SISTEMA = 3) And ComCLS.FrmVenda <> "Entrega" Then
                 GuidVenda = New GUIDVenda
-                TipoNfeEntrega = RalreTix.TiposNFe.Venda
+                TipoNfeEntrega = TipoNota.Venda
             End If
 
             If ComCLS.FrmVenda = "Entrega" Then
@@ -54,7 +54,7 @@ Partial Public Class FRM_Pagamento
                 If ComCLS.ProcuraCampoBD1("GuidNfe", Config.ConexaoDados, sql, False, True) Then
                     If ComCLS.Retorno1 <> "" Then
                         GuidVenda = New GUIDVenda
-                        TipoNfeEntrega = RalreTix.TiposNFe.Venda
+                        TipoNfeEntrega = TipoNota.Venda
                         GuidVenda(TipoNfeEntrega) = ComCLS.Retorno1.ToString
                     End If
                 End If

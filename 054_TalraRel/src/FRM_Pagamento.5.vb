@@ -128,11 +128,11 @@ Partial Public Class FRM_Pagamento
                         lblSaldoPontoFidelidade.Visible = True
                         ' Example: with 1200 current points and 200 being redeemed, the label
                         ' shows "Saldo de Pontos: 1000".
-                        lblSaldoPontoFidelidade.Text = "Saldo de Pontos: " & (FidelidadeWeb.saldoCliente.ConsultarSaldoResult.Objeto.Ponto.PontosAtuais - PontosResgate).ToString
+                        lblSaldoPontoFidelidade.Text = "Saldo de Pontos: " & (FidelidadeWeb.saldoCliente.ConsultarSaldoResult.Objeto.Ponto.PontosAtuais - ComCLS.PontosResgate).ToString
                         ImprimirSaldoFidelidade = True
                     End If
 
-                    lblPontoFidelidadeGanhar.Text = "Pontos Fidelidade a Ganhar: " & PontosGanhos.ToString
+                    lblPontoFidelidadeGanhar.Text = "Pontos Fidelidade a Ganhar: " & ComCLS.PontosGanhos.ToString
 
                 Else
                     pnlInfosFidelidadeWebTouch.Visible = True
@@ -146,11 +146,11 @@ Partial Public Class FRM_Pagamento
                              Not IsNothing(FidelidadeWeb.saldoCliente.ConsultarSaldoResult.Objeto) AndAlso
                              Not IsNothing(FidelidadeWeb.saldoCliente.ConsultarSaldoResult.Objeto.Cpf) Then
                         lblSaldoPontoFidelidadeTouch.Visible = True
-                        lblSaldoPontoFidelidadeTouch.Text = "Saldo de Pontos: " & (FidelidadeWeb.saldoCliente.ConsultarSaldoResult.Objeto.Ponto.PontosAtuais - PontosResgate).ToString
+                        lblSaldoPontoFidelidadeTouch.Text = "Saldo de Pontos: " & (FidelidadeWeb.saldoCliente.ConsultarSaldoResult.Objeto.Ponto.PontosAtuais - ComCLS.PontosResgate).ToString
                         ImprimirSaldoFidelidade = True
                     End If
 
-                    lblPontoFidelidadeGanharTouch.Text = "Pontos Fidelidade a Ganhar: " & PontosGanhos.ToString
+                    lblPontoFidelidadeGanharTouch.Text = "Pontos Fidelidade a Ganhar: " & ComCLS.PontosGanhos.ToString
                 End If
             Else
                 pnlInfosFidelidadeWeb.Visible = False

@@ -64,7 +64,7 @@ Partial Public Class FRM_Pagamento
                 resultado.Comprovantes.Add(New ComprovanteTEF With {
                 .MensagemFormatada = ("Via Cliente:" & vbCrLf & row.Item("ComprovanteCliente").ToString()),
                 .Mensagem = ("Via Cliente:" & vbCrLf & row.Item("ComprovanteCliente").ToString()).Split(vbCrLf),
-                .TipoVia = TipoViaComprovanteTEF.Cliente
+                .TipoVia = TipoViaComprovanteTEF.ViaCliente
             })
 
                 ' The store copy is added only when more than one copy is configured and the row
@@ -74,7 +74,7 @@ Partial Public Class FRM_Pagamento
                         resultado.Comprovantes.Add(New ComprovanteTEF With {
                         .MensagemFormatada = ("Via Estabelecimento:" & vbCrLf & row.Item("ComprovanteEstabelecimento").ToString()),
                         .Mensagem = ("Via Estabelecimento:" & vbCrLf & row.Item("ComprovanteEstabelecimento").ToString()).Split(vbCrLf),
-                        .TipoVia = TipoViaComprovanteTEF.Cliente
+                        .TipoVia = TipoViaComprovanteTEF.ViaCliente
                     })
                     End If
                 End If

@@ -457,7 +457,7 @@ Partial Public Class FRM_Pedido
                 Case 1
 
                 Case Else
-                    If TelaPesquisa(Me.txtInputDado.Text) = False Then
+                    If TelaPesquisa(Me.txtInputDado.Text, False) = False Then
                         retorno = False
                         Return retorno
                     Else

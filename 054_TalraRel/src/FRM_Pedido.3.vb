@@ -460,7 +460,7 @@ Partial Public Class FRM_Pedido
     ''' </summary>
     Private Function IncluirItem() As Boolean
 
-        Dim MyDataSet As New Data.DataSet
+        Dim MyDataSet As New DataSet
 
         ' The sale GUID is set before IncluirPedido, because PEDIDO_INSERT sends it when the first
         ' item creates the order.

@@ -429,7 +429,7 @@ Partial Public Class FRM_Pedido
                 ItemPedidoTaxa.Total = pedidoRelatorio.DespesaServico
                 ItemPedidoTaxa.CodigoProdutoImpressao = 997
 
-                If formImp.Escolha = ClassesDraveDex.TipoImpressaoPedidoVenda.RelatorioGerencial Then
+                If formImp.Escolha = ClassesDraveDex.TipoImpressaoPedidoVenda.ImprimirA4 Then
 
 
                     'Incluindo impressão da taxa de servico, desde que já não tenha sido impressa
@@ -483,7 +483,7 @@ Partial Public Class FRM_Pedido
                         pedidoRelatorio.Itens.Remove(ItemPedidoTaxa)
                     End If
 
-                ElseIf formImp.Escolha = ClassesDraveDex.TipoImpressaoPedidoVenda.NotaFiscalECF Then
+                ElseIf formImp.Escolha = ClassesDraveDex.TipoImpressaoPedidoVenda.ImprimirNaoFiscal Then
                     ' A receipt failure only shows a message. The form is still cleared below
                     ' and the order stays Liberado.
                     If PedidoFuncoesFiscais.EmitirComprovantePagamento(pedidoRelatorio, txtNome.Text, txtEnderecoEntrega.Text,

@@ -310,7 +310,7 @@ Errou:
             BloqueiaMenu(btnMenuCardapio)
             txtInputDado.Enabled = False
 
-            TelaCardapio(0, "Cardápio")
+            TelaCardapio(0, "Cardápio", False, False)
 
 
             ' A menu pick is used only when a code came back and the input is in "Código" mode.
@@ -511,7 +511,7 @@ Errou:
 
         Try
             ' The new customer form is pre-filled from the phone and customer code boxes.
-            TelaCadastro(txtTelefone.Text, True, txtCodigo.Text)
+            TelaCadastro(txtTelefone.Text, True, txtCodigo.Text, False)
 
         Catch ex As Exception
 

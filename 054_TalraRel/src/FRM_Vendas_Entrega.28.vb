@@ -360,7 +360,7 @@ Partial Public Class FRM_Vendas_Entrega
                 Me.txtInputDado.Focus()
                 Exit Sub
             End If
-            TelaVisualizaPendenciaEnvioPontoFidelidade()
+            TelaVisualizaPendenciaEnvioPontoFidelidade(True)
             LimpaeFoco(txtInputDado)
         Catch ex As Exception
         End Try

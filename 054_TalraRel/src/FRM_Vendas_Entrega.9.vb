@@ -254,7 +254,7 @@ Partial Public Class FRM_Vendas_Entrega
             Dim strSQL2 As String
 
             'DEFAULT
-            strSQL = "Execute Seleciona_Pedido_Entrega " & FuncoesDados.crtNumero(-8888) & "," & FuncoesDados.crtNumero(txtCodigo.Text) & "," & FuncoesDados.crtNumero(ClasseFuncoesGerais.ConfigLoja()) & "," & FuncoesDados.crtNumero(Pedido)
+            strSQL = "Execute Seleciona_Pedido_Entrega " & FuncoesDados.crtNumero(-8888) & "," & FuncoesDados.crtNumero(txtCodigo.Text) & "," & FuncoesDados.crtNumero(ClasseFuncoesGerais.ConfigLoja) & "," & FuncoesDados.crtNumero(Pedido)
             ' This is the default status. It changes only when a specific order is given and its
             ' last row is found.
             txtStatus.Text = "Conta do Cliente Aberta"
@@ -620,7 +620,7 @@ Partial Public Class FRM_Vendas_Entrega
                 Case "Quantidade"
                     FuncoesDados.TelaExpliquePadrao("Observações", ArmazenaSubgrupo, "")
                     ' The text returned by the observation screen is kept for the next item.
-                    ArmazenaObservacao = ClasseFuncoesGerais.arzExpliquePadrao()
+                    ArmazenaObservacao = ClasseFuncoesGerais.arzExpliquePadrao
                     Exit Sub
 
             End Select

@@ -1163,4 +1163,12 @@ chega:
         End Try
     End Function
 
+
+    ''' <summary>
+    ''' A happy-hour rule counts only on a weekday its flags allow and between its start and end
+    ''' date and time.
+    ''' </summary>
+    Private Function JaFoiCalculado(ByVal produto As ProdutoHappyHour) As Boolean
+        Return produto.DiaDaSemana = Now.DayOfWeek AndAlso (Now.DayOfWeek <> DayOfWeek.Sunday OrElse produto.Domingo) AndAlso Now >= produto.DataInicioCheia AndAlso Now <= produto.DataTerminoCheia
+    End Function
 End Class

@@ -71,7 +71,7 @@ Partial Public Class Frm_Balcao_Touch
                         dblDescontoFrac = C_dblCampo(ComCLS.Retorno2)
 
                         'Se estiver no setor não quero os valores, pois somar na finalização
-                        If SetorSelecionado IsNot Nothing Then dblValorRateioServico = 0
+                        If GlobaisSetores.SetorSelecionado IsNot Nothing Then dblValorRateioServico = 0
 
                         ' There are two pricing modes. When fractions are not charged at the
                         ' highest price, every line that is not deleted adds quantity times price,

@@ -36,10 +36,10 @@ Partial Public Class Frm_Balcao_Touch
             For X As Integer = 0 To iCount - 1
                 ''Se não começar com separador
                 If Not lstProduto.Items(X).SubItems(ColunasLista.Col_Produto).Text.StartsWith("----") Then
-                    If arzCount = Util.Conversoes.Converters.C_dblCampo(GetLstTexto(lstProduto, X, ColunasLista.Col_LancamentoCodigo)) Then
+                    If arzCount = Util.Conversoes.Converters.C_dblCampo(GetLstTexto(lstProduto, X, ColunasLista.Col_Item)) Then
 
                         If ECF_OK Then
-                            If Not UsarECF.CancelaItemECF(Config.Config_Perifericos_Modelo_ECF, GetLstTexto(lstProduto, X, ColunasLista.Col_ItemNumero), Config.TerminalNumero, ClasseFuncoesGerais.ConfigLoja, ComCLS.comTempECF, Config.ConexaoDadosLocal, Config.Config_Perifericos_Serie_ECF, Config.Config_Perifericos_Numero_ECF) Then
+                            If Not UsarECF.CancelaItemECF(Config.Config_Perifericos_Modelo_ECF, GetLstTexto(lstProduto, X, ColunasLista.Col_ItemECF), Config.TerminalNumero, ClasseFuncoesGerais.ConfigLoja, ComCLS.comTempECF, Config.ConexaoDadosLocal, Config.Config_Perifericos_Serie_ECF, Config.Config_Perifericos_Numero_ECF) Then
                                 ' Returns False without touching this row. Rows matched earlier in
                                 ' the loop are already marked and already removed from the combo
                                 ' table.
@@ -439,13 +439,13 @@ Partial Public Class Frm_Balcao_Touch
             For X = ItemNumero To 0 Step -1
                 If YesUmSeparador(X) Then Exit For
                 If YesUmProduto(X) Then
-                    wLancamentoCodigo = GetLstTexto(lstProduto, X, ColunasLista.Col_LancamentoCodigo)
-                    wProdutoCodigo = GetLstTexto(lstProduto, X, ColunasLista.Col_ProdutoCodigo)
+                    wLancamentoCodigo = GetLstTexto(lstProduto, X, ColunasLista.Col_Item)
+                    wProdutoCodigo = GetLstTexto(lstProduto, X, ColunasLista.ColCodigo)
                     Exit For
                 End If
                 If YesUmComplemento(X) Then
-                    wLancamentoCodigo = GetLstTexto(lstProduto, X, ColunasLista.Col_LancamentoCodigo)
-                    wProdutoCodigo = GetLstTexto(lstProduto, X, ColunasLista.Col_ProdutoCodigo)
+                    wLancamentoCodigo = GetLstTexto(lstProduto, X, ColunasLista.Col_Item)
+                    wProdutoCodigo = GetLstTexto(lstProduto, X, ColunasLista.ColCodigo)
                     Exit For
                 End If
                 Contador = Contador + 1

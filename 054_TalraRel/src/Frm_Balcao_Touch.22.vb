@@ -154,7 +154,7 @@ Partial Public Class Frm_Balcao_Touch
     Private Sub TelaCardapioFRM()
 
         Try
-            FuncoesDados.TelaCardapio(0, "Cardápio")
+            FuncoesDados.TelaCardapio(0, "Cardápio", False, False)
             ' An empty code means the menu was closed without a choice.
             If FuncoesDados.ArmazenaCodigoCardapio <> "" Then
                 ' A temporary button carries the product code in Tag and the name in Text, because
@@ -165,7 +165,7 @@ Partial Public Class Frm_Balcao_Touch
                 ' blnVendeItemTouch stays False during this sale, and pending messages are
                 ' processed before it is set back to True.
                 blnVendeItemTouch = False
-                VendeItemTouch(sbtn, lstProduto, 1)
+                VendeItemTouch(sbtn, lstProduto, 1, False)
                 Application.DoEvents()
                 blnVendeItemTouch = True
             End If

@@ -395,7 +395,7 @@ Nopers:
             End If
 
             ' Clears the screen only after every print step has passed.
-            FrmErase()
+            FrmErase(False)
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -412,7 +412,7 @@ Nopers:
         Try
 
             If Not ComCLS.NumeroCancelaConta(Config.ConexaoDadosLocal, Config.ConexaoDados, txtMesa.Text, "ERRO NO FECHAMENTO DE CONTA TOUCH", Config.ConfigUsuarioNome, ClasseFuncoesGerais.ConfigLoja, Now, Config.ConfigDataCaixa, True, Config.CaixaNumero, ComCLS.FrmVenda) Then
-                Call FrmErase()
+                Call FrmErase(False)
                 Exit Function
             Else
                 Return True

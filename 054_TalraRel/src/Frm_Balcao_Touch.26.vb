@@ -208,7 +208,7 @@ Partial Public Class Frm_Balcao_Touch
         Try
 
             If ValidaEmDigitacao() Then
-                TelaReimprimeFechamentosCaixas()
+                TelaReimprimeFechamentosCaixas(True)
             End If
         Catch ex As Exception
 
@@ -332,7 +332,7 @@ Partial Public Class Frm_Balcao_Touch
                 Else
                     'TEF Dedicado não permite movimentação no ECF
 
-                    TelaTEFADM()
+                    TelaTEFADM(True)
                 End If
             End If
         Catch ex As Exception
@@ -370,8 +370,8 @@ Partial Public Class Frm_Balcao_Touch
                 TEFAtivado = False
             End If
         Catch ex As Exception
-            ClassesDraveDex.MontaMsgErro(ex.Message, True)
-            ClassesDraveDex.MontaInsertErro(ex.Message)
+            ClassesDraveDex.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClassesDraveDex.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Sub
 

@@ -31,7 +31,7 @@ Partial Public Class Frm_Balcao_Touch
 
 
             If ValidaEmDigitacao() Then
-                FrmTeclado("", "Pedido", txtPedido)
+                FrmTeclado("", "Pedido", txtPedido, True)
             Else
                 Return False
             End If
@@ -106,7 +106,7 @@ Partial Public Class Frm_Balcao_Touch
             ' central-delivery report.
             If Not MesaOUPedidoBalcao Then
 
-                FrmTeclado("", "Entregador", txtEntregador)
+                FrmTeclado("", "Entregador", txtEntregador, True)
                 If txtEntregador.Text = "" Then Return False
 
                 ' The courier must exist in this store before the departure is written.
@@ -242,7 +242,7 @@ Partial Public Class Frm_Balcao_Touch
                     NumeroNFD = FuncoesDados.ComCLS.Retorno1
                 End If
 
-                If FuncoesDados.ComCLS.EmiteImpressoNFD2(NumeroNFD, isBalcao, ClasseFuncoesGerais.ConfigLoja, DescontoPaga, Mesa, Config.ConexaoDados, "NFD", "C:\ms\misterchefnet\misterchefnet.ini", Config.TerminalNumero, FuncoesDados.QueryProdutoNFD(Mesa, True), txtTaxaEntrega.Text, ClasseFuncoesGerais.ConfigLoja, , , FuncoesDados.C_dblCampo(txtTotal.Text) + FuncoesDados.C_dblCampo(txtDesconto.Text), FuncoesDados.ClienteEcfNfe.Nome, FuncoesDados.ClienteEcfNfe.CPF, FuncoesDados.ClienteEcfNfe.Endereco, FuncoesDados.ClienteEcfNfe.Bairro, FuncoesDados.ClienteEcfNfe.CEP, FuncoesDados.ClienteEcfNfe.Cidade, FuncoesDados.ClienteEcfNfe.Telefone, FuncoesDados.ClienteEcfNfe.Estado, FuncoesDados.ClienteEcfNfe.Inscricao, 1, FuncoesDados.ComCLS.EntregaCORTESIA, FuncoesDados.ComCLS.FrmVenda, Config.ConexaoDadosLocal, Config.CaixaNumero, FuncoesDados.ComCLS.comTempECF, FuncoesDados.ComCLS.EntregaDINHEIRO, FuncoesDados.ComCLS.EntregaCHEQUE, FuncoesDados.ComCLS.EntregaCARTAO, FuncoesDados.ComCLS.EntregaTICKET, FuncoesDados.ComCLS.EntregaCONTRAVALE, FuncoesDados.ComCLS.EntregaASSINADA, "N", , FuncoesDados.ClienteEcfNfe.TipoPessoa, FuncoesDados.ClienteEcfNfe.Numero, FuncoesDados.ClienteEcfNfe.Complemento, FuncoesDados.ClienteEcfNfe.DDD, FuncoesDados.ComCLS.nfe_Emite) Then
+                If FuncoesDados.ComCLS.EmiteImpressoNFD2(NumeroNFD, isBalcao, ClasseFuncoesGerais.ConfigLoja, DescontoPaga, Mesa, Config.ConexaoDados, "NFD", "C:\ms\misterchefnet\misterchefnet.ini", Config.TerminalNumero, FuncoesDados.QueryProdutoNFD(Mesa, True, False), txtTaxaEntrega.Text, ClasseFuncoesGerais.ConfigLoja, , , FuncoesDados.C_dblCampo(txtTotal.Text) + FuncoesDados.C_dblCampo(txtDesconto.Text), FuncoesDados.ClienteEcfNfe.Nome, FuncoesDados.ClienteEcfNfe.CPF, FuncoesDados.ClienteEcfNfe.Endereco, FuncoesDados.ClienteEcfNfe.Bairro, FuncoesDados.ClienteEcfNfe.CEP, FuncoesDados.ClienteEcfNfe.Cidade, FuncoesDados.ClienteEcfNfe.Telefone, FuncoesDados.ClienteEcfNfe.Estado, FuncoesDados.ClienteEcfNfe.Inscricao, 1, FuncoesDados.ComCLS.EntregaCORTESIA, FuncoesDados.ComCLS.FrmVenda, Config.ConexaoDadosLocal, Config.CaixaNumero, FuncoesDados.ComCLS.comTempECF, FuncoesDados.ComCLS.EntregaDINHEIRO, FuncoesDados.ComCLS.EntregaCHEQUE, FuncoesDados.ComCLS.EntregaCARTAO, FuncoesDados.ComCLS.EntregaTICKET, FuncoesDados.ComCLS.EntregaCONTRAVALE, FuncoesDados.ComCLS.EntregaASSINADA, "N", , FuncoesDados.ClienteEcfNfe.TipoPessoa, FuncoesDados.ClienteEcfNfe.Numero, FuncoesDados.ClienteEcfNfe.Complemento, FuncoesDados.ClienteEcfNfe.DDD, FuncoesDados.ComCLS.nfe_Emite) Then
                     ' This skips the whole ECF block. InseriuCOOTabela stays False, so
                     ' EntregaImpressoFiscalUpdate runs at gravaImpresso.
                     GoTo gravaImpresso

@@ -325,7 +325,7 @@ Partial Public Class Frm_Balcao_Touch
                 ' With a sector already selected, it must be in the operator's list for this store
                 ' and match NomeDoSetor. Otherwise the operator is offered another sector from the
                 ' list.
-                If SetorSelecionado IsNot Nothing Then
+                If GlobaisSetores.SetorSelecionado IsNot Nothing Then
                     ListaTemp = SetoresDeAcesso.Where(Function(cd) cd.CodigoLoja = ConfigLoja And cd.Descricao = NomeDoSetor).ToList
                     If ListaTemp.Count > 0 Then
                         TrocarUsuario()

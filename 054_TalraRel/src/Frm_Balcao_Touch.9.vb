@@ -30,7 +30,7 @@ Partial Public Class Frm_Balcao_Touch
             CarregaProduto = False
             Dim strConn As String
             ' An offline terminal reads products from ConexaoDadosLocal instead of ConexaoDados.
-            If TerminalOffLine Then
+            If ComCLS.TerminalOffLine Then
                 strConn = ConexaoDadosLocal
             Else
                 strConn = ConexaoDados
@@ -61,7 +61,7 @@ Partial Public Class Frm_Balcao_Touch
                 ' [Desconto Automatico] = 0 filter are used. Every other sale mode also hides
                 ' products with automatic discount. InStr returns 0 when the text is not found, so
                 ' the Or of the two positions is nonzero when either text appears.
-                If InStr(FrmVenda, "Balcão") Or InStr(FrmVenda, "Contingência") Then
+                If InStr(ComCLS.FrmVenda, "Balcão") Or InStr(ComCLS.FrmVenda, "Contingência") Then
                     If EhMaisVendidos Then
                         ' Best sellers are sorted by [Ordem Mais Vendidos], renamed to [Ordem
                         ' Touch] so the paging code reads one column for both lists. Rows with

@@ -765,7 +765,7 @@ Partial Public Class FRM_Vendas_Entrega_Pagamento_2
 
             Dim ValorASerOferecido As String = FRM_Vendas_Entregas_Memoria.txtTotal.Text
 
-            If Not TelaEscolheDesconto(ValorASerOferecido) Then
+            If Not TelaEscolheDesconto(ValorASerOferecido, False) Then
                 Return False
             End If
 
