@@ -867,7 +867,7 @@ Public Class ClsEntregaProgramada
     Sub MarcarContaCorrenteAssinada(ByVal nrPedido As String)
         Try
             Dim sql = String.Format("update [Conta Corrente Assinada] set Entrega_Programada = 1 Where [Nº Cupom] = {0}", PedidoSQL(nrPedido))
-            If Not BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, sql, False, True, False) Then
+            If Not DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, sql, False, True, False) Then
                 Throw New Exception("Falha ao definir entrega programada em contas correntes assinadas")
             End If
         Catch ex As Exception

@@ -505,7 +505,7 @@ Public Class Desperdicio
     ''' </summary>
     ''' <param name="idDesperdicio"></param>
     ''' <param name="deletar">Quando deletar é true antera o status do item para 2</param>
-    Public Function AtualizaDesperdicio(ByVal idDesperdicio As String, ByVal deletar As Boolean) As Boolean
+    Public Function AtualizaDesperdicio(ByVal idDesperdicio As String, Optional ByVal deletar As Boolean = False) As Boolean
 
         Dim sql As New System.Text.StringBuilder
         Dim retorno As Boolean

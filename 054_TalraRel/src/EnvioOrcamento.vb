@@ -68,7 +68,7 @@ Public Class EnvioOrcamento
                     End If
 
                     Dim conteudoEmail As New ConteudoEmail
-                    conteudoEmail.PesquisaConteudoEmail(ClassesMisterChefNet.ConteudoEmail.TipoEmailEnum.Pedido)
+                    conteudoEmail.PesquisaConteudoEmail(ClassesMisterChefNet.ConteudoEmail.TipoEmailEnum.Orcamento)
 
                     Dim strSubject As String = conteudoEmail.Subject
 

@@ -55,7 +55,7 @@ Partial Public Module FuncoesDados
 
     End Sub
 
-    Public Function TelaExpliquePadrao(ByVal TelaTP As String, ByVal Subgrupo As String, ByVal ObInicio As String) As Boolean
+    Public Function TelaExpliquePadrao(ByVal TelaTP As String, ByVal Subgrupo As String, Optional ByVal ObInicio As String = "") As Boolean
         TelaExpliquePadrao = False
         Try
             Dim ObsFrm As New FRM_Observacao_Produto

@@ -402,7 +402,7 @@ Partial Module FuncoesDados
     End Function
 
 #Region "Gaveta de Dinheiro"
-    Public Function GavetaDinheito(ByVal Usuario As Boolean) As Boolean
+    Public Function GavetaDinheito(Optional ByVal Usuario As Boolean = False) As Boolean
         GavetaDinheito = False
         Dim Porta As String
         Dim IP As String

@@ -634,6 +634,13 @@ Partial Public Module FuncoesDados
         End Try
     End Function
 
+    ''' <summary>
+    ''' The updater download has finished: it is run as the installed Atualizador.exe is above.
+    ''' </summary>
+    Private Sub br(ByVal fileName As String)
+        Process.Start(fileName, "/SILENT")
+    End Sub
+
 #End Region
 
 End Module

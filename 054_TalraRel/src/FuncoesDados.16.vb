@@ -624,7 +624,7 @@ finalerro:
             Comando &= "," & C_numCampo(ComCLS.NumeroSequencia)
             Comando &= "," & crtTextoNullo(guidVendaGravar)
 
-            If Not BancoDados.Util.DBUtil.QueryExecuteBD(StringConexaoR, Comando, TemWEB) Then
+            If Not DBUtil.QueryExecuteBD(StringConexaoR, Comando, TemWEB) Then
                 TransfereProdutoC = False
                 Exit Function
             End If

@@ -247,7 +247,7 @@ Partial Public Module FuncoesDados
     ''' <summary>
     ''' Same sequence as TelaCadastroBairros, for the credit card screen.
     ''' </summary>
-    Public Function TelaCadastroCartoesCredito(ByVal PedeSenha As Boolean, ByVal WebS As Boolean) As Boolean
+    Public Function TelaCadastroCartoesCredito(ByVal PedeSenha As Boolean, Optional ByVal WebS As Boolean = False) As Boolean
         Dim tela As FRM_Cadastro_Cartoes_Credito
         Try
             TelaCadastroCartoesCredito = False
@@ -297,7 +297,7 @@ Partial Public Module FuncoesDados
     ''' <summary>
     ''' Same sequence as TelaCadastroBairros, for the client screen.
     ''' </summary>
-    Public Function TelaCadastroClientes(ByVal PedeSenha As Boolean, ByVal WebS As Boolean) As Boolean
+    Public Function TelaCadastroClientes(ByVal PedeSenha As Boolean, Optional ByVal WebS As Boolean = False) As Boolean
         Dim tela As FRM_Cadastro_Clientes
         Try
             TelaCadastroClientes = False
@@ -552,7 +552,7 @@ Partial Public Module FuncoesDados
     ''' <summary>
     ''' Same sequence as TelaCadastroBairros, for the employee screen.
     ''' </summary>
-    Public Function TelaCadastroFuncionarios(ByVal Password As Boolean, ByVal Web As Boolean) As Boolean
+    Public Function TelaCadastroFuncionarios(ByVal Password As Boolean, Optional ByVal Web As Boolean = False) As Boolean
         Dim tela As FRM_Cadastro_Funcionarios
         Try
             TelaCadastroFuncionarios = False

@@ -18,7 +18,7 @@ Partial Public Module FuncoesDados
     ''' runs store, web flag, user, the reverse order. It returns True only when every step and
     ''' every restore succeeds. Any exception shows its message and returns False.
     ''' </summary>
-    Public Function TelaCadastroGrupoSubgrupo(ByVal ComPWD As Boolean, ByVal ComWEB As Boolean) As Boolean
+    Public Function TelaCadastroGrupoSubgrupo(ByVal ComPWD As Boolean, Optional ByVal ComWEB As Boolean = False) As Boolean
 
         Dim retorno As Boolean = False
 
@@ -303,7 +303,7 @@ Partial Public Module FuncoesDados
     ''' Opens the cancellation reasons screen. Exceptions go to ComCLS.cErro.GravaLogErro under
     ''' "FuncoesDados" rather than MontaMsgErro, and the result is still False.
     ''' </summary>
-    Public Function TelaCadastroMotivosCancelamentos(ByVal PedeSenha As Boolean, ByVal WebS As Boolean) As Boolean
+    Public Function TelaCadastroMotivosCancelamentos(ByVal PedeSenha As Boolean, Optional ByVal WebS As Boolean = False) As Boolean
         Dim retorno As Boolean = False
         Try
 

@@ -214,7 +214,7 @@ Partial Public Module FuncoesDados
     ''' This has the same sequence as the area and model screens, but errors go through MontaMsgErro
     ''' and MontaInsertErro instead of cErro.GravaLogErro.
     ''' </summary>
-    Public Function TelaCadastroObservacoesPedido(ByVal PedeSenha As Boolean, ByVal WebS As Boolean) As Boolean
+    Public Function TelaCadastroObservacoesPedido(ByVal PedeSenha As Boolean, Optional ByVal WebS As Boolean = False) As Boolean
 
         TelaCadastroObservacoesPedido = False
 
@@ -525,7 +525,7 @@ Partial Public Module FuncoesDados
     ''' Opens the product list. It never asks for a password or checks access, and the logged user
     ''' is left as is. Only TemWEB is saved and restored around the dialog.
     ''' </summary>
-    Public Function TelaCardapio(ByVal IndexBusca As Integer, ByVal TipoBusca As String, ByVal ProdutoInsumo As Boolean, ByVal WEB As Boolean, Optional ByVal CodReferencia As String = "", Optional ByVal BloqueiaMenuFiscal As Boolean = False, Optional ByVal CadRefProd As String = "", Optional ByVal Fornecedor As Integer = 0, Optional ByVal apenasConsulta As Boolean = False) As Boolean
+    Public Function TelaCardapio(ByVal IndexBusca As Integer, ByVal TipoBusca As String, Optional ByVal ProdutoInsumo As Boolean = False, Optional ByVal WEB As Boolean = False, Optional ByVal CodReferencia As String = "", Optional ByVal BloqueiaMenuFiscal As Boolean = False, Optional ByVal CadRefProd As String = "", Optional ByVal Fornecedor As Integer = 0, Optional ByVal apenasConsulta As Boolean = False) As Boolean
         TelaCardapio = False
         Try
             If ValorTemOriginalWEB() = False Then
@@ -707,7 +707,7 @@ Partial Public Module FuncoesDados
     ''' Same view-only sequence as TelaVisualizaProdutos. Access goes through acessoConfirma, and
     ''' errors are only shown in a MsgBox.
     ''' </summary>
-    Public Function TelaReimprimeFechamentosCaixas(ByVal pedeSenha As Boolean) As Boolean
+    Public Function TelaReimprimeFechamentosCaixas(Optional ByVal pedeSenha As Boolean = True) As Boolean
         TelaReimprimeFechamentosCaixas = False
         Try
             If UsuarioArmazenaLogado() = False Then

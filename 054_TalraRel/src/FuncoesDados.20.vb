@@ -18,7 +18,7 @@ Partial Public Module FuncoesDados
     ''' value, and switches to the default store. After the dialog it switches the store again, then
     ''' restores TemWEB and the user, in reverse order of setup.
     ''' </summary>
-    Public Function TelaCadastroProdutos(ByVal arzPWD As Boolean, ByVal TemWEB As Boolean, Optional ByVal NFe_NewRowNFe As Boolean = False, Optional ByVal NFe_CodigoProdutoNF As String = "", Optional ByVal NFe_NomeProdutoNF As String = "", Optional ByVal NFe_NomeFornecedorNF As String = "", Optional ByVal NFe_CodFornecedorNF As String = "", Optional ByVal NFe_UnCompra As String = "") As Boolean
+    Public Function TelaCadastroProdutos(ByVal arzPWD As Boolean, Optional ByVal TemWEB As Boolean = False, Optional ByVal NFe_NewRowNFe As Boolean = False, Optional ByVal NFe_CodigoProdutoNF As String = "", Optional ByVal NFe_NomeProdutoNF As String = "", Optional ByVal NFe_NomeFornecedorNF As String = "", Optional ByVal NFe_CodFornecedorNF As String = "", Optional ByVal NFe_UnCompra As String = "") As Boolean
         Try
 
             If UsuarioArmazenaLogado() = False Then
@@ -176,7 +176,7 @@ Partial Public Module FuncoesDados
     ''' Same sequence as TelaCadastroProdutos. A denied access shows a message and returns False
     ''' through Exit Function.
     ''' </summary>
-    Public Function TelaCadastroTickets(ByVal PedeSenha As Boolean, ByVal WebS As Boolean) As Boolean
+    Public Function TelaCadastroTickets(ByVal PedeSenha As Boolean, Optional ByVal WebS As Boolean = False) As Boolean
         Try
             If UsuarioArmazenaLogado() = False Then
                 Return False

@@ -13,6 +13,18 @@ Imports DevExpress.XtraPrinting
 Imports DevExpress.XtraEditors
 Imports ClassesMisterChefNet.Configuracoes
 Partial Module FuncoesDados
+    Private m_NFCe As ClassesMisterChefNet.NotaFiscalNFCe
+
+    Private ReadOnly Property NFCe As ClassesMisterChefNet.NotaFiscalNFCe
+        Get
+            ' Created on first use, as the NFC-e screens do.
+            If m_NFCe Is Nothing Then
+                m_NFCe = New ClassesMisterChefNet.NotaFiscalNFCe(ComCLS)
+            End If
+            Return m_NFCe
+        End Get
+    End Property
+
 
     Public ECF_OK As Boolean
 
@@ -574,6 +586,31 @@ AtualizaRetornosSE:
             Botao.Visibility = BarItemVisibility.Never
         Catch ex As Exception
 
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The touch menu buttons (PowerButtonMenuItem) of the older screens: hidden, shortcut removed.
+    ''' </summary>
+    Sub BloqueiaMenu(ByVal Botao)
+        Try
+
+            Botao.Shortcut = Shortcut.None
+            Botao.Visible = False
+
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Sub DesbloqueiaMenu(ByVal Botao As Object, ByVal Atalho As Shortcut)
+        Try
+
+            Botao.Enabled = True
+            Botao.Shortcut = Atalho
+            Botao.Visible = True
+
+        Catch ex As Exception
         End Try
     End Sub
 

@@ -168,7 +168,7 @@ Partial Public Module FuncoesDados
 
     End Function
 
-    Public Function GetLstTexto(ByVal Controle As System.Windows.Forms.ListView, ByVal Index As Integer, ByVal Coluna As Integer) As String
+    Public Function GetLstTexto(ByVal Controle As System.Windows.Forms.ListView, ByVal Index As Integer, Optional ByVal Coluna As Integer = 0) As String
         ' Coluna -1 reads the item's own text, which is the first column. A bad index or column
         ' gives Nothing because the exception is swallowed.
         GetLstTexto = Nothing
@@ -592,7 +592,7 @@ Partial Public Module FuncoesDados
 
     End Function
 
-    Public Function usuarioConectado(ByVal CxAberto As Boolean, Optional ByVal Msg As Boolean = True) As Boolean
+    Public Function usuarioConectado(Optional ByVal CxAberto As Boolean = True, Optional ByVal Msg As Boolean = True) As Boolean
 
         usuarioConectado = False
 

@@ -112,6 +112,12 @@ Partial Module FuncoesDados
     ''' Only the cards for which CartaoPosRemover returns True are removed, and the rest stay. A
     ''' list that is Nothing is left alone.
     ''' </summary>
+    Private Function CartaoPosRemover(ByVal cartao As ClassesMisterChefNet.CartaoCredito) As Boolean
+        ' Cards typed in for the POS terminal go; those a TEF transaction already approved (received
+        ' at the comanda or paid through the TEF DLL) stay.
+        Return Not (cartao.RecebimentoComanda OrElse cartao.TefPorDll)
+    End Function
+
     Public Sub CartaoArrayDeletaPos()
         Try
             If CartoesCredito IsNot Nothing Then
@@ -175,7 +181,7 @@ Partial Module FuncoesDados
         End Try
     End Function
 
-    Public Function TelaEscolheFuncao(ByVal arzOperacao As String, ByVal arzPagamento As Boolean, ByVal permiteLancamentoManual As Boolean) As Boolean
+    Public Function TelaEscolheFuncao(ByVal arzOperacao As String, Optional ByVal arzPagamento As Boolean = False, Optional ByVal permiteLancamentoManual As Boolean = False) As Boolean
         TelaEscolheFuncao = False
         Try
             Dim TelaFuncao As New FRM_Escolhe_Funcao

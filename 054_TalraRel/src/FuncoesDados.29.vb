@@ -54,8 +54,8 @@ Partial Public Module FuncoesDados
                                         ByVal Valor As String, _
                                         ByVal TelaTP As String, _
                                         ByVal arzConta As Boolean, _
-                                        ByVal TipoPagamento As String, _
-                                        ByVal arzAUTO As Boolean, _
+                                        Optional ByVal TipoPagamento As String = "DINHEIRO", _
+                                        Optional ByVal arzAUTO As Boolean = False, _
                                         Optional ByVal Motivo As String = "") As Boolean
 
         ' Each Exit Function below returns the function's implicit Boolean result, which is False,
@@ -271,7 +271,7 @@ Partial Public Module FuncoesDados
 
             ' The database update runs only after printing has succeeded. If the update fails, the
             ' function returns False even though the receipt is already out.
-            If BancoDados.Util.DBUtil.QueryExecuteBD(Conn, "Execute Troco_Extra_Update " & crtNumero(Valor), False, True, False) = True Then
+            If DBUtil.QueryExecuteBD(Conn, "Execute Troco_Extra_Update " & crtNumero(Valor), False, True, False) = True Then
                 RETURN_VALUE = True
             Else
                 RETURN_VALUE = False
@@ -459,7 +459,7 @@ Partial Public Module FuncoesDados
             If Zerado Then
                 ' Every row of [Contas Fechadas] is deleted before the password screen. A refused
                 ' password therefore returns False with the table already emptied.
-                If Not BancoDados.Util.DBUtil.QueryExecuteBD(StringConnR, "DELETE FROM [Contas Fechadas]", False, True, False) Then
+                If Not DBUtil.QueryExecuteBD(StringConnR, "DELETE FROM [Contas Fechadas]", False, True, False) Then
                     RETURN_VALUE = False
                     Exit Function
                 End If
@@ -491,7 +491,7 @@ Partial Public Module FuncoesDados
             End If
 
             If Zerado Then
-                If BancoDados.Util.DBUtil.QueryExecuteBD(StringConnR, "Execute Numero_Cupom_Zeramento", False, True, False) Then
+                If DBUtil.QueryExecuteBD(StringConnR, "Execute Numero_Cupom_Zeramento", False, True, False) Then
                     RETURN_VALUE = True
                     MsgBox("Cupom zerado com sucesso !", 0 + 64, Config.paf_nome)
                     Exit Function

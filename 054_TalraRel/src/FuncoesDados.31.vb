@@ -115,7 +115,7 @@ Partial Module FuncoesDados
                 'modo office
                 str_guid = "guid"
             End If
-            If BancoDados.Util.DBUtil.QueryExecuteBD(strCon, "update [terminal server] set [" & str_guid & "] = " & Util.Texto.banco(guidTexto, 0, False) _
+            If DBUtil.QueryExecuteBD(strCon, "update [terminal server] set [" & str_guid & "] = " & Util.Texto.banco(guidTexto, 0, False) _
                                          & " where [terminal] = " & Util.Numero.banco(terminal, False), False, True, False) = True Then
                 ' Kept only after a successful write, so ConfigPcExpGUID always matches what was
                 ' stored for this session.

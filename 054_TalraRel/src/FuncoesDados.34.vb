@@ -82,17 +82,17 @@ Partial Public Module FuncoesDados
                 ' A leftover intpos.tmp is renamed to the numbered response name so the
                 ' pending-operation check below finds it. linhaTef is never assigned in this
                 ' function, so it is 0 here.
-                If File.Exists(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos.tmp") Then
+                If System.IO.File.Exists(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos.tmp") Then
                     Rename(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos.tmp", UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & Conversoes.Converters.Formata_Numero_Fixo(linhaTef, 3, 0))
                 End If
 
-                If File.Exists(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & Conversoes.Converters.Formata_Numero_Fixo(linhaTef, 3, 0)) Then
+                If System.IO.File.Exists(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & Conversoes.Converters.Formata_Numero_Fixo(linhaTef, 3, 0)) Then
                     ' No keeps the pending response file and stops. Yes deletes the file before a
                     ' new request is written.
                     If MsgBox("Existe uma operação pendente, Sim cancela a operação !", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "TEF") = MsgBoxResult.No Then
                         Return False
                     Else
-                        If File.Exists(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & Conversoes.Converters.Formata_Numero_Fixo(linhaTef, 3, 0)) Then
+                        If System.IO.File.Exists(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & Conversoes.Converters.Formata_Numero_Fixo(linhaTef, 3, 0)) Then
                             Kill(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & Conversoes.Converters.Formata_Numero_Fixo(linhaTef, 3, 0))
                         End If
                     End If
@@ -241,7 +241,7 @@ Partial Public Module FuncoesDados
     ''' For example, a limit of 100 with two grouped tables gives 300. Without Padrao, each card's
     ''' customer data is loaded and the card limits are added up.
     ''' </summary>
-    Public Function PropertyNumeroLista(ByVal Controle As ListView, ByVal arzNumero As String, ByVal Padrao As Boolean) As Boolean
+    Public Function PropertyNumeroLista(ByVal Controle As ListView, ByVal arzNumero As String, Optional ByVal Padrao As Boolean = False) As Boolean
 
         Dim enviacomando As SqlCommand
 

@@ -253,6 +253,14 @@ Partial Public Module FuncoesDados
         End Try
 
     End Function
+    ''' <summary>
+    ''' The form with the null flag is the shared converter's (a null or blank field gives "0", or
+    ''' "null" when ComNull is True).
+    ''' </summary>
+    Public Function C_boolCampo(ByVal Campo As Object, ByVal ComNull As Boolean) As String
+        Return Util.Conversoes.Converters.C_boolCampo(Campo, ComNull)
+    End Function
+
     Public Function C_boolCampo(ByVal Campo As Boolean) As Integer
 
         Try

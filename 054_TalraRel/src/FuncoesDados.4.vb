@@ -326,7 +326,7 @@ Partial Public Module FuncoesDados
         End Try
     End Function
 
-    Public Function CarregaGridTotalLocal(ByVal strConn As String, ByVal Controle As Object, ByVal Consulta As String, ByVal WebService As Boolean) As Boolean
+    Public Function CarregaGridTotalLocal(ByVal strConn As String, ByVal Controle As Object, ByVal Consulta As String, Optional ByVal WebService As Boolean = False) As Boolean
         CarregaGridTotalLocal = False
         Try
             Controle.DataSource = ComCLS.CarregaGridTotal(strConn, Consulta, WebService).Tables(0)

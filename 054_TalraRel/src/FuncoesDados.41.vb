@@ -195,14 +195,14 @@ Partial Public Module FuncoesDados
 
     Sub CalculaDescontoCombo(ByRef comboDesconto As Combo,
                              ByRef lstProduto As ListView,
-                             ByRef contadorDescontoTelaDeDesconto As Integer,
-                             ByRef valorDescontoTelaDeDesconto As Decimal,
-                             ByRef contadorDescontoProdutoCombo As Integer,
-                             ByRef valorDescontoProdutoCombo As Decimal,
-                             lblTextoDesconto As Object,
-                             lblValorDesconto As Object,
-                             totalVenda As Decimal,
-                             guidVenda As Guid)
+                             Optional ByRef contadorDescontoTelaDeDesconto As Integer = 0,
+                             Optional ByRef valorDescontoTelaDeDesconto As Decimal = 0,
+                             Optional ByRef contadorDescontoProdutoCombo As Integer = 0,
+                             Optional ByRef valorDescontoProdutoCombo As Decimal = 0,
+                             Optional lblTextoDesconto As Object = Nothing,
+                             Optional lblValorDesconto As Object = Nothing,
+                             Optional totalVenda As Decimal = 0,
+                             Optional guidVenda As Guid = Nothing)
         Try
 
             ' Card sales that charge consumption get no combo discount at all.

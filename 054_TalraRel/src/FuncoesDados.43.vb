@@ -9,9 +9,21 @@ Imports RalreTix.Models
 Imports RalreTix.Models.InformarDadosPagamento
 
 Partial Public Module FuncoesDados
+    Private m_frmCalculadora As Frm_Calculadora
+
+    Private ReadOnly Property frmCalculadora As Frm_Calculadora
+        Get
+            ' The calculator form the TEF screens open, created on first use and then kept.
+            If m_frmCalculadora Is Nothing Then
+                m_frmCalculadora = New Frm_Calculadora()
+            End If
+            Return m_frmCalculadora
+        End Get
+    End Property
+
 #Region "Dados"
 #Region "TefViaDll"
-    Public Function ProcessarTefViaDll(ByVal guidVenda As Guid, ByVal form As Form, ByVal numeroMesa As String, ByVal coo As String) As Boolean
+    Public Function ProcessarTefViaDll(ByVal guidVenda As Guid, ByVal form As Form, Optional ByVal numeroMesa As String = "", Optional ByVal coo As String = "") As Boolean
         Dim pagamentoTef As New BellaTo.PagamentoTefDll
         Dim listaPagamentoTef As New List(Of BellaTo.PagamentoTefDll)
         Try

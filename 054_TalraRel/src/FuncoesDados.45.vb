@@ -1,6 +1,6 @@
 Partial Module FuncoesDados
 
-    Public Function sistemaAbertura(ByVal tela As String, ByVal operador As String, ByVal senha As String, ByVal abertura As Boolean, ByVal campo As String, ByVal acesso As String, ByVal digital As Integer) As Boolean
+    Public Function sistemaAbertura(ByVal tela As String, ByVal operador As String, ByVal senha As String, Optional ByVal abertura As Boolean = False, Optional ByVal campo As String = "", Optional ByVal acesso As String = Nothing, Optional ByVal digital As Integer = 0) As Boolean
         Dim xOperador, senhaProvi, rs, guid_value As String
         Dim x As Integer
         Dim Y As String

@@ -479,7 +479,7 @@ Sair:
     ''' Same rules as ChecaTxtNumerico. It tells the user why on length and sign failures, while
     ''' empty or non-numeric text fails silently. Exit Function returns False.
     ''' </summary>
-    Public Function ChecaTxtNumerico2(ByVal Texto As String, ByVal Comprimento As Integer, ByVal AceitaZero As Boolean) As Boolean
+    Public Function ChecaTxtNumerico2(ByVal Texto As String, ByVal Comprimento As Integer, Optional ByVal AceitaZero As Boolean = False) As Boolean
 
         Try
             'se estiver vazio sai da função false

@@ -266,7 +266,7 @@ Partial Public Module FuncoesDados
     End Function
 
 
-    Function TelaPassword(ByVal abertura As Boolean, ByVal tela As String, ByVal tipoAcesso As String, Optional ByVal fecha As Boolean = True) As Boolean
+    Function TelaPassword(Optional ByVal abertura As Boolean = False, Optional ByVal tela As String = "", Optional ByVal tipoAcesso As String = "Visualizar", Optional ByVal fecha As Boolean = True) As Boolean
 
         Dim i As Integer = 0
 

@@ -11,7 +11,7 @@ Partial Public Module FuncoesDados
     ''' every step succeeds. A failed query or spacer step returns False without the Catch block, so
     ''' KeyBloqueado is not called on that path.
     ''' </summary>
-    Public Function ProdutoCarregaNumero(ByVal Controle As ListView, ByVal itemNumero As String, ByVal ExibeHora As Boolean, ByVal CarregaNaoEncerrado As Boolean) As Boolean
+    Public Function ProdutoCarregaNumero(ByVal Controle As ListView, ByVal itemNumero As String, Optional ByVal ExibeHora As Boolean = False, Optional ByVal CarregaNaoEncerrado As Boolean = True) As Boolean
         Dim ComTabela As DataSet
         Dim comExecuta As Boolean
         Try

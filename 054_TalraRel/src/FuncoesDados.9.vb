@@ -17,8 +17,8 @@ Partial Public Module FuncoesDados
     ''' reached. descontoGravado and contadorDesconto are updated for the caller.
     ''' </summary>
     Public Function PropertyCalculaNumero(Mesa As String, ByVal txtSubtotal As System.Object, ByVal txtServico As System.Object, ByVal txtDesconto As System.Object, _
-                                            ByVal txtTotal As System.Object, ByVal ContadorInteiros As System.Object, OperacaoFRM As String, ByVal txtEntrega As Object, TxEntrega As String, descontoCombo As Decimal, ByRef descontoGravado As Decimal, ByRef contadorDesconto As Decimal, pedidoOnline As Boolean _
-                                            , descontoFidelidade As Decimal) As Boolean
+                                            ByVal txtTotal As System.Object, ByVal ContadorInteiros As System.Object, OperacaoFRM As String, ByVal txtEntrega As Object, TxEntrega As String, descontoCombo As Decimal, Optional ByRef descontoGravado As Decimal = 0, Optional ByRef contadorDesconto As Decimal = 0, Optional pedidoOnline As Boolean = False _
+                                            , Optional descontoFidelidade As Decimal = 0) As Boolean
         Dim I As Integer = 0
         Dim idFracao As Integer
         Dim Servico_Integer As String

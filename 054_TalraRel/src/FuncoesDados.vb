@@ -85,11 +85,13 @@ Partial Public Module FuncoesDados
     Public Licenca_FTP As String
     Public Licenca_Franquia As Boolean
     Public Licenca_GECF As Boolean
+    Public Licenca_Gerador_Relatorio As Boolean
     Public Licenca_Grupo_Multiloja As String
     Public Licenca_Link_Atualizacao As String
     Public Licenca_Live As Boolean
     Public Licenca_Loja As String
     Public Licenca_MT As Integer
+    Public Licenca_PED As Boolean
     Public Licenca_Pocket As Integer
     Public Licenca_RF As Integer
     Public Licenca_Revenda As Boolean
