@@ -22,7 +22,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
     ''' mensagemErro, errors are written into it instead of shown in a message box. Every bare Exit
     ''' Function returns False.
     ''' </summary>
-    Public Function VendeItemProduto(ByVal Apaga As Boolean, Optional ByVal ItemLast As Boolean = True, Optional ByVal ItemEspecial As Boolean = False, Optional ByVal CodigoAdicional As Int32 = 0, Optional ByVal QuantidadeAdicional As String = "", Optional ByVal itemFidelidade As ItensFidelidadeOferta = Nothing, Optional ByRef mensagemErro As String = "", Optional ByVal iniciouFracao As Boolean = False, Optional ByVal produtoHappyHourPendente As ProdutoHappyHourPendente = Nothing) As Boolean
+    Public Function VendeItemProduto(Optional ByVal Apaga As Boolean = True, Optional ByVal ItemLast As Boolean = True, Optional ByVal ItemEspecial As Boolean = False, Optional ByVal CodigoAdicional As Int32 = 0, Optional ByVal QuantidadeAdicional As String = "", Optional ByVal itemFidelidade As ItensFidelidadeOferta = Nothing, Optional ByRef mensagemErro As String = "", Optional ByVal iniciouFracao As Boolean = False, Optional ByVal produtoHappyHourPendente As ProdutoHappyHourPendente = Nothing) As Boolean
         Dim usar_Cobrar_Servico As Boolean
         Dim coluna_Imposto As String
         Dim coluna_Tributo As String
