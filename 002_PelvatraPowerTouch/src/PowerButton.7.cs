@@ -44,6 +44,7 @@ namespace Pelvatra.PowerTouch
 			asSimpleButton = DefaultStyle,
 			Clear = 2, Filled = 3, Gradient = 4, Paint = 5, asdExtraSmall = 6, asdFlatCorporateStyle = 7,
 			asdMenuBarAppearance = 8, asdNoneGradient = 9, asdRaised = 10, asdWindowsXPProfessional = 11,
+			asdAppearanceStyleStandard = DefaultStyle, asdAppearanceStyleXP = asdWindowsXPProfessional,
 		}
 		
 		public enum asdBorderStyle
@@ -58,6 +59,7 @@ namespace Pelvatra.PowerTouch
 			asNoBorder = None, asdBorderNone = None, asdNoBorder = None, asdNoBorders = None,
 			Normal = Solid, Rectangle = Solid, asdBorder = Solid, asdBorderSolid = Solid, asdStandard = Solid,
 			Button = 5,
+			asdBorderSingle = Solid, asdBorderStyleNone = None,
 		}
 		
 		public enum asdClickSound
@@ -69,7 +71,8 @@ namespace Pelvatra.PowerTouch
 			asdDefaultSound = Sound1,
 			Default = Sound1, Normal = Sound1,
 			None = NoSound, asdNone = NoSound, asclkNoSound = NoSound, asdClickNone = NoSound, Disable = NoSound, Unavailable = NoSound,
-			asdClickSoundSystem = 3
+			asdClickSoundSystem = 3,
+			asdClickSoundNone = NoSound, asdClickSoundStandard = Sound1
 		}
 
 		public enum asdFlatStyle
@@ -86,6 +89,7 @@ namespace Pelvatra.PowerTouch
 			asdStandard = Standard, asdFlatStandard = Standard,
 			asdFlatOnMouseIn = Popup, asFSBorderHot = Popup,
 			Opaque = 6,
+			asdFlatStyleStandard = Standard,
 		}
 		
 		public enum asdGradientFillStyle
@@ -111,6 +115,7 @@ namespace Pelvatra.PowerTouch
 			Variant_2 = GradientStyleVariant2,
 			Diagonal = 4, Haze = 5, Mirror = 6, Pulse = 7, asGSTLinearUp = 8, asdDoped = 9, asdDownMenuBarVariant = 10,
 			asdFromTopLeftToBottomRight = 11, asdLightInnerEdge = 12, asdReverse = 13, asdVertVariantTopUp = 14,
+			asdGradientStyleVariantInner = 15, asdGradientVertical = 16,
 		}
 		
 		public enum asdImageEffect
@@ -128,6 +133,7 @@ namespace Pelvatra.PowerTouch
 			asdDarken = Darker, asdDarkenEffect = Darker,
 			FadeAlpha = 5, MoveDown1px_Right1px_FadeAlpha = 6, Sharpen = 7, Smooth = 8, Underline = 9, asUnderLine = Underline,
 			Zoom = 10, asdZoom = Zoom, asdGrayscale = 11, asdShrink = 12, whenMouseDown_ImageDisabled = 13,
+			asdImageEffectHotLight = Lighter, asdImageEffectSharpen = Sharpen, asdImageEffectDrop = 14, asdImageEffectRotateHorizontal = 15,
 		}
 		
 		public enum asdTranslucentStyle
@@ -143,7 +149,8 @@ namespace Pelvatra.PowerTouch
 			Normal = 0,
 			Stretched = 1,
 			asdImageStyle3D = 2,
-			FixedSizeProportionate = Normal
+			FixedSizeProportionate = Normal,
+			asdImageTopLeft = Normal
 		}
 		
 		public enum asdMenuButtonStyle
@@ -156,7 +163,8 @@ namespace Pelvatra.PowerTouch
 			RightClick = PushButtonAndDropdownMenu,
 			asdDefault = PushButtonAndDropdownMenu, SplitButton = PushButtonAndDropdownMenu, asdSeparateMenuButton = PushButtonAndDropdownMenu,
 			PullDownMenu = DropdownMenu, asMenuButton = DropdownMenu,
-			Bar = 3, Triangle = 4, asdSmall = 5
+			Bar = 3, Triangle = 4, asdSmall = 5,
+			asdMenuButtonStyleRegular = PushButtonAndDropdownMenu, asdMenuButtonStyleUpDown = 6
 		}
 		
 		public enum asdXPColorScheme
@@ -168,7 +176,8 @@ namespace Pelvatra.PowerTouch
 			asdDefault = AutoDetect,
 			Default = AutoDetect,
 			Color_Normal = Blue, XPDefault = Blue, asXPBlue = Blue, asdBlue = Blue,
-			None = 4, asdNone = None, asdXPNone = None, xpcNone = None, asdNoXPCorporateScheme = None
+			None = 4, asdNone = None, asdXPNone = None, xpcNone = None, asdNoXPCorporateScheme = None,
+			asdXPBlue = Blue, asdXPColorSchemeBlue = Blue
 		}
 		
 		// Bevel is a width in pixels; not caring about it leaves the button's own width.

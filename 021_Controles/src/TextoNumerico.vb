@@ -920,6 +920,12 @@ Public Class TextoNumerico
             _Formatacao = Value
         End Set
     End Property
+    ' Values the forms' designer code stores on the box (the field before it, its value and the
+    ' value being typed); nothing in the box reads them.
+    Public Property Anterior As Control
+    Public Property Valor As Nullable(Of Decimal)
+    Public Property NovoValor As Nullable(Of Decimal)
+
     Public _MostrarMensagem As Boolean = True
     Public Property MostrarMensagem As Boolean
         Get

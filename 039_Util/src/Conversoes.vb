@@ -424,7 +424,7 @@ Namespace Conversoes
         ''' Cuts or pads Texto to exactly Tamanho characters. Alinhamento 1 left, 2 centred,
         ''' 3 right; any other value left.
         ''' </summary>
-        Public Function crtTextoFixo(ByVal Texto As String, ByVal Tamanho As Integer, ByVal Alinhamento As Integer) As String
+        Public Function crtTextoFixo(ByVal Texto As String, ByVal Tamanho As Integer, Optional ByVal Alinhamento As Integer = 1) As String
             Try
                 If Texto Is Nothing Then Texto = ""
                 If Tamanho <= 0 Then Return ""

@@ -449,7 +449,7 @@ Partial Public Class ClassesFiscais
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function ImprimeTEFADMECF(ModeloECF As String, ArquivoTEF As String, NumeroViasTEF As Integer, arzCaixa As String, comTempECF As String,
-                                     ConnL As String, SerieECF As String, ConfigDiaECF As String, arzLoja As String, NumeroECF As String, Exibe As Boolean) As Boolean
+                                     ConnL As String, SerieECF As String, ConfigDiaECF As String, arzLoja As String, NumeroECF As String, Optional Exibe As Boolean = True) As Boolean
 
         ' comTempECF is a String in this method, not a Boolean as in the others. It is passed
         ' unchanged to the Bematech and Elgin drivers.

@@ -139,6 +139,13 @@ Public Class CartaoCredito
         End Set
     End Property
 
+    ' TefPorDll as the payment screen compares it: 1 for a TEF DLL card, 0 otherwise.
+    Public ReadOnly Property TEFDLL() As Integer
+        Get
+            Return If(_TefPorDll, 1, 0)
+        End Get
+    End Property
+
 #End Region
 
 End Class

@@ -9,7 +9,7 @@ Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     ''' <summary>
-    ''' Runs Comando once and copies columns of the first row only into Retorno1 to Retorno60.
+    ''' Runs Comando once and copies columns of the first row only into Retorno1 to Retorno66.
     ''' CampoN always feeds RetornoN by position. TemWEB picks the remote service. Otherwise the
     ''' query runs on clsConnection when that is set, or else on StringConnR. The Retorno values are
     ''' written in place rather than returned, so the next call replaces them and callers must read
@@ -72,7 +72,13 @@ Partial Public Class ClasseFuncoesGerais
                                       Optional ByVal Campo57 As String = "",
                                       Optional ByVal Campo58 As String = "",
                                       Optional ByVal Campo59 As String = "",
-                                      Optional ByVal Campo60 As String = "") As Boolean
+                                      Optional ByVal Campo60 As String = "",
+                                      Optional ByVal Campo61 As String = "",
+                                      Optional ByVal Campo62 As String = "",
+                                      Optional ByVal Campo63 As String = "",
+                                      Optional ByVal Campo64 As String = "",
+                                      Optional ByVal Campo65 As String = "",
+                                      Optional ByVal Campo66 As String = "") As Boolean
 
         Dim inicia As Date
         ' This stays False until every requested column has been copied. An exception partway
@@ -432,6 +438,36 @@ Partial Public Class ClasseFuncoesGerais
                     If Campo60 <> "" Then
                         If Not IsDBNull(dt.Tables(0).Rows(0)(Campo60)) Then
                             Retorno60 = dt.Tables(0).Rows(0)(Campo60)
+                        End If
+                    End If
+                    If Campo61 <> "" Then
+                        If Not IsDBNull(dt.Tables(0).Rows(0)(Campo61)) Then
+                            Retorno61 = dt.Tables(0).Rows(0)(Campo61)
+                        End If
+                    End If
+                    If Campo62 <> "" Then
+                        If Not IsDBNull(dt.Tables(0).Rows(0)(Campo62)) Then
+                            Retorno62 = dt.Tables(0).Rows(0)(Campo62)
+                        End If
+                    End If
+                    If Campo63 <> "" Then
+                        If Not IsDBNull(dt.Tables(0).Rows(0)(Campo63)) Then
+                            Retorno63 = dt.Tables(0).Rows(0)(Campo63)
+                        End If
+                    End If
+                    If Campo64 <> "" Then
+                        If Not IsDBNull(dt.Tables(0).Rows(0)(Campo64)) Then
+                            Retorno64 = dt.Tables(0).Rows(0)(Campo64)
+                        End If
+                    End If
+                    If Campo65 <> "" Then
+                        If Not IsDBNull(dt.Tables(0).Rows(0)(Campo65)) Then
+                            Retorno65 = dt.Tables(0).Rows(0)(Campo65)
+                        End If
+                    End If
+                    If Campo66 <> "" Then
+                        If Not IsDBNull(dt.Tables(0).Rows(0)(Campo66)) Then
+                            Retorno66 = dt.Tables(0).Rows(0)(Campo66)
                         End If
                     End If
 
@@ -808,6 +844,36 @@ Partial Public Class ClasseFuncoesGerais
                     If Campo60 <> "" Then
                         If Not IsDBNull(dr(Campo60)) Then
                             Retorno60 = dr(Campo60).ToString
+                        End If
+                    End If
+                    If Campo61 <> "" Then
+                        If Not IsDBNull(dr(Campo61)) Then
+                            Retorno61 = dr(Campo61).ToString
+                        End If
+                    End If
+                    If Campo62 <> "" Then
+                        If Not IsDBNull(dr(Campo62)) Then
+                            Retorno62 = dr(Campo62).ToString
+                        End If
+                    End If
+                    If Campo63 <> "" Then
+                        If Not IsDBNull(dr(Campo63)) Then
+                            Retorno63 = dr(Campo63).ToString
+                        End If
+                    End If
+                    If Campo64 <> "" Then
+                        If Not IsDBNull(dr(Campo64)) Then
+                            Retorno64 = dr(Campo64).ToString
+                        End If
+                    End If
+                    If Campo65 <> "" Then
+                        If Not IsDBNull(dr(Campo65)) Then
+                            Retorno65 = dr(Campo65).ToString
+                        End If
+                    End If
+                    If Campo66 <> "" Then
+                        If Not IsDBNull(dr(Campo66)) Then
+                            Retorno66 = dr(Campo66).ToString
                         End If
                     End If
                 End If

@@ -299,6 +299,9 @@ Public Class claSenhaConexao
         Enum_SenhaDadosLocal = 2
         Enum_pwdIdMDB = 3
         Enum_SenhaDadosGECF = 4
+        ' The names the program's start gives the first two.
+        SenhaConexao = Enum_SenhaDados
+        SenhaConexaoLocal = Enum_SenhaDadosLocal
     End Enum
 
 

@@ -9,5 +9,10 @@ Namespace ClassesMisterChefNet
         Public Function CDbl2(ByVal Texto As String) As Double
             Return Util.Conversoes.Converters.CDbl2(Texto)
         End Function
+
+        <Extension()>
+        Public Function FormataPreco(ByVal Preco As String) As String
+            Return Util.Texto.FormataPreco(Preco)
+        End Function
     End Module
 End Namespace

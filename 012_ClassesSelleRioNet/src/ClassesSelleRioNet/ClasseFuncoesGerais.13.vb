@@ -80,6 +80,14 @@ Partial Public Class ClasseFuncoesGerais
 
     End Function
 
+    ''' <summary>
+    ''' An information message under the program's name, as the import screens close with.
+    ''' </summary>
+    Public Sub Informacao(ByVal Mensagem As String)
+        KeyBloqueado(False)
+        MsgBox(Mensagem, MsgBoxStyle.Information, Configuracoes.Config.paf_nome)
+    End Sub
+
     Public Shared Function MontaMsgErro(ByVal MsgErro As String, Optional ByVal Msg As Boolean = True) As String
         Try
             KeyBloqueado(False)

@@ -169,6 +169,12 @@ Partial Public Class ClasseFuncoesGerais
             Retorno58 = ""
             Retorno59 = ""
             Retorno60 = ""
+            Retorno61 = ""
+            Retorno62 = ""
+            Retorno63 = ""
+            Retorno64 = ""
+            Retorno65 = ""
+            Retorno66 = ""
             ZeraRetornos15 = True
         Catch ex As Exception
         End Try

@@ -314,6 +314,12 @@ Partial Public Class ClasseFuncoesGerais
     Public Retorno58 As String
     Public Retorno59 As String
     Public Retorno60 As String
+    Public Retorno61 As String
+    Public Retorno62 As String
+    Public Retorno63 As String
+    Public Retorno64 As String
+    Public Retorno65 As String
+    Public Retorno66 As String
 
     Public CompletouFracao As Boolean
 

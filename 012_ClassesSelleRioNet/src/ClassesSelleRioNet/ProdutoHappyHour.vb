@@ -80,6 +80,9 @@ Public Class ProdutoHappyHour
     Public Property PrecoDesconto As Decimal
     Public Property SomenteUmProduto As Boolean
     Public Property LancarProximoPedido As Boolean
+    ' The quantity of the product a sale must reach for the rule to apply. The rule table holds
+    ' no such column, so it stays 0 and every sale of the product qualifies.
+    Public Property QuantidadeItens As Decimal
 
     Public Sub New()
         Me.ContadorProdutos = Nothing

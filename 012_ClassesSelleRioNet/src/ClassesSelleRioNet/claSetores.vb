@@ -318,6 +318,7 @@ Public Class claSetores
                         .Tela = drwLinha("Tela").ToString
                         .Setor = drwLinha("Setor").ToString
                         .TelaAcesso = drwLinha("TelaAcesso").ToString
+                        .CodigoLoja = NumeroLojaIni
 
                         Dim c() As String = drwLinha("CorTela").ToString.Split(";"c)
 
@@ -376,6 +377,27 @@ End Class
         Public Property DataCriacao As Date
         Public Property DataModificacao As Date
         Public Property Marcar As Boolean
+        ' The store whose sectors ListarSetores read.
+        Public Property CodigoLoja As String
+
+        ' The names the sale screens give the same fields: Codigo is ID, Nome and Descricao are Setor.
+        Public ReadOnly Property Codigo As String
+            Get
+                Return ID
+            End Get
+        End Property
+
+        Public ReadOnly Property Nome As String
+            Get
+                Return Setor
+            End Get
+        End Property
+
+        Public ReadOnly Property Descricao As String
+            Get
+                Return Setor
+            End Get
+        End Property
     End Class
 
     ''' <summary>

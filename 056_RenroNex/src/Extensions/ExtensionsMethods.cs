@@ -196,6 +196,14 @@ namespace RenroNex.Extensions
         }
 
         /// <summary>
+        /// Only the digits of the text, as typed or pasted with separators: "3519 0112-345" gives "35190112345".
+        /// </summary>
+        public static string ExtractNumber(this string value)
+        {
+            return value == null ? null : new string(value.Where(char.IsDigit).ToArray());
+        }
+
+        /// <summary>
         /// Accented letters become plain ones (ç becomes c); with removerCaracterEspecial what is
         /// then left outside printable ASCII (º, ª, – ...) is dropped.
         /// </summary>
