@@ -41,9 +41,9 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             ' stopped before Close.
             If Me.PageLoad(False) = False Then
                 Me.AllowClose = True
-                ClassesMisterChefNet.FuncoesDados.ComCLS.FrmVenda = Nothing
+                FuncoesDados.ComCLS.FrmVenda = Nothing
                 Me.Timer1.Enabled = False
-                ClassesMisterChefNet.FuncoesDados.EncerraTelaVendas = True
+                FuncoesDados.EncerraTelaVendas = True
 
                 Me.Close()
                 Exit Sub

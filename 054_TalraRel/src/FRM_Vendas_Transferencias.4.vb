@@ -310,7 +310,7 @@ Partial Public Class FRM_Vendas_Transferencias
                         Dim FrmOrigem = "MESA ABERTA"
 
                         Dim transf As TransferenciaHappyHourPai
-                        transf = lista.Where(Function(c) c.CodigoProdutoOriginal = CLng(GridView1.GetRowCellDisplayText(i, "Código Produto"))).FirstOrDefault()
+                        transf = lista.Where(Function(c) c.CodigoProduto = CLng(GridView1.GetRowCellDisplayText(i, "Código Produto"))).FirstOrDefault()
 
                         Dim ehPrecoEphProduto As Boolean
 
@@ -374,7 +374,7 @@ Partial Public Class FRM_Vendas_Transferencias
                         si = "UPDATE [Movimentação] SET [Impresso] = {0}, [ImprimirItem] = {1} WHERE [MESA] = {2} AND [Contador Unico] = {3}"
                         si = String.Format(si, C_boolCampo(statusImpresso), C_boolCampo(statusImprimirItem), crtNumero(NumeroDestino), Util.Texto.banco(ClasseFuncoesGerais.ContadorUnicoMovimentacao, 0, False))
 
-                        If BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, si, False, True, False) = False Then
+                        If DBUtil.QueryExecuteBD(Config.ConexaoDados, si, False, True, False) = False Then
                             GoTo FALHOU
                         End If
 
@@ -493,7 +493,7 @@ Partial Public Class FRM_Vendas_Transferencias
                         End If
 
                         si = "update Movimentação set GuidAdicional = '" & Replace(GuidAdicional, "'", "''") & "', [Código Adicional] =" & crtNumero(GridView1.GetRowCellDisplayText(i, "Código Adicional")) & " WHERE [Mesa] = " & crtNumero(NumeroDestino) & " and [Contador Inteiros] = " & crtNumero(ContadorInteiros) & vbTab & "AND [Encerrado] = 1 and [Código Produto]= " & crtNumero(GridView1.GetRowCellDisplayText(i, "Código Produto"))
-                        If BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, si, False, True, False) = False Then
+                        If DBUtil.QueryExecuteBD(Config.ConexaoDados, si, False, True, False) = False Then
                             GoTo FALHOU
                         End If
 
@@ -510,7 +510,7 @@ Partial Public Class FRM_Vendas_Transferencias
                     Dim script As String
 
                     script = String.Format("UPDATE [ITENSHAPPYHOUR] SET MESA = {0} WHERE MESA = {1} AND ContadorUnico = {2}", crtNumero(NumeroDestino), crtNumero(NumeroOrigem), pai.ContadorUnicoOriginal)
-                    If BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, script, False, True, False) = False Then
+                    If DBUtil.QueryExecuteBD(Config.ConexaoDados, script, False, True, False) = False Then
                         Return False
                     End If
 
@@ -541,11 +541,11 @@ Partial Public Class FRM_Vendas_Transferencias
 
                         si2 = "UPDATE ITENSHAPPYHOUR SET QtdOriginal = QtdOriginal - {0} WHERE [ContadorUnico] = {1} AND [Mesa] = {2} AND CodProdutoHappyHour = {3} AND ContadorProdutos IS NOT NULL"
                         si2 = String.Format(si2, item.QtdTransferida, pai.ContadorUnicoOriginal, crtNumero(NumeroOrigem), item.CodigoProduto)
-                        BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
+                        DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
 
                         si2 = "UPDATE ITENSHAPPYHOUR SET QtdOriginal = QtdOriginal + {0}, QtdDisponivel = QtdDisponivel + {0} WHERE [ContadorUnico] = {1} AND [Mesa] = {2} AND CodProdutoHappyHour = {3}"
                         si2 = String.Format(si2, item.QtdTransferida, pai.ContadorUnicoNovo, crtNumero(NumeroDestino), item.CodigoProduto)
-                        BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
+                        DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
 
                         claHappyHour.BaixaItemHappyHour(item.CodigoProduto, item.QtdTransferida, "S"c, pai.ContadorUnicoNovo, CInt(item.ContadorProdutos), CInt(crtNumero(NumeroDestino)))
                     Next
@@ -577,11 +577,11 @@ Partial Public Class FRM_Vendas_Transferencias
 
                             si2 = "UPDATE ITENSHAPPYHOUR SET QtdOriginal = QtdOriginal - {0}, QtdDisponivel = QtdDisponivel - {0} WHERE [ContadorUnico] = {1} AND [Mesa] = {2} AND CodProdutoHappyHour = {3}"
                             si2 = String.Format(si2, item.QtdTransferida, pai.ContadorUnicoOriginal, crtNumero(NumeroOrigem), item.CodigoProduto)
-                            BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
+                            DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
 
                             si2 = "UPDATE ITENSHAPPYHOUR SET QtdOriginal = QtdOriginal + {0}, QtdDisponivel = QtdDisponivel + {0} WHERE [ContadorUnico] = {1} AND [Mesa] = {2} AND CodProdutoHappyHour = {3}"
                             si2 = String.Format(si2, item.QtdTransferida, pai.ContadorUnicoNovo, crtNumero(NumeroDestino), item.CodigoProduto)
-                            BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
+                            DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
 
                         Next
 
@@ -590,14 +590,14 @@ Partial Public Class FRM_Vendas_Transferencias
                             Dim si2 As String = ""
                             si2 = "UPDATE ITENSHAPPYHOUR SET QtdOriginal = QtdOriginal - {0}, QtdDisponivel = QtdDisponivel - {0} WHERE [ContadorUnico] = {1} AND [Mesa] = {2} AND CodProdutoHappyHour = {3} AND ContadorProdutos IS NULL"
                             si2 = String.Format(si2, item.QtdTransferida, pai.ContadorUnicoOriginal, crtNumero(NumeroOrigem), item.CodigoProduto)
-                            BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
+                            DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
 
                             si2 = "UPDATE ITENSHAPPYHOUR SET QtdOriginal = QtdOriginal + {0}, QtdDisponivel = QtdDisponivel + {0} WHERE [ContadorUnico] = {1} AND [Mesa] = {2} AND CodProdutoHappyHour = {3} AND ContadorProdutos IS NULL"
                             si2 = String.Format(si2, item.QtdTransferida, pai.ContadorUnicoNovo, crtNumero(NumeroDestino), item.CodigoProduto)
-                            BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
+                            DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
 
                             si2 = String.Format("DELETE FROM ITENSHAPPYHOUR WHERE [ContadorUnico] = {0} AND [Mesa] = {1} AND CodProdutoHappyHour = {2} AND ContadorProdutos IS NOT NULL", pai.ContadorUnicoOriginal, crtNumero(NumeroOrigem), item.CodigoProduto)
-                            BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
+                            DBUtil.QueryExecuteBD(Config.ConexaoDados, si2, Config.TemWEB, True, False)
                         Next
                     End If
 

@@ -484,18 +484,18 @@ Partial Public Class FRM_Vendas_Transferencias
         sqlParcial = String.Format("UPDATE [Movimentação] SET [descontoSocioTorcedor] = {0} WHERE [Mesa] = {1} AND [Código Produto] = {2} AND [Contador Inteiros] = {3}", descontoSocioTorcedorParcial.ToString.Replace(",", "."), mesaOrigem, codigoProduto, contadorInteirosOrigem)
 
         ' The destination changes run only when the source update succeeded.
-        If Not BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, sqlParcial, Configuracoes.Config.TemWEB, True, False) Then
+        If Not DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, sqlParcial, Configuracoes.Config.TemWEB, True, False) Then
         Else
             ' If the destination has a member CPF, it is stamped on all of that table's rows.
             ' Otherwise the destination's CPF and discount are cleared. Both updates target
             ' NumeroDestino.
             If CDbl(cpfSocioTocedorDestino) <> 0 Then
                 sqlParcial = String.Format("UPDATE [Movimentação] SET [cpfSocioTorcedor] = '{0}' WHERE MESA = {1} ", cpfSocioTocedorDestino, NumeroDestino)
-                If Not BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, sqlParcial, False, True, False) Then
+                If Not DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, sqlParcial, False, True, False) Then
                 End If
             Else
                 sqlParcial = String.Format("UPDATE [Movimentação] SET [cpfSocioTorcedor] = '0', [descontoSocioTorcedor] = 0 WHERE MESA = {0} ", NumeroDestino)
-                If Not BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, sqlParcial, False, True, False) Then
+                If Not DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, sqlParcial, False, True, False) Then
                 End If
             End If
         End If
