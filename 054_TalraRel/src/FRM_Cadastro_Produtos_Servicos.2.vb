@@ -39,12 +39,12 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
 #Region "Variáveis Globais"
 
-    Private arzNewRowNFe As Boolean = False
-    Private arzCodigoRefNFe As String = ""
-    Private arzNomeProdutoNfe As String = ""
-    Private arzFornecedorNFe As String = ""
-    Private arzCodFornecedorNFe As String = ""
-    Private arzUnCompra As String = ""
+    Friend arzNewRowNFe As Boolean = False
+    Friend arzCodigoRefNFe As String = ""
+    Friend arzNomeProdutoNfe As String = ""
+    Friend arzFornecedorNFe As String = ""
+    Friend arzCodFornecedorNFe As String = ""
+    Friend arzUnCompra As String = ""
 
 #End Region
 
