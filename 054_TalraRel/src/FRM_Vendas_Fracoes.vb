@@ -232,7 +232,7 @@ Public Class FRM_Vendas_Fracoes
                 "Nome Produto", "Pesável", "Quantidade Venda", "Créditos", "Preço Venda", _
                 "Permitir Venda Fracionada", "Subgrupo", "Estoque OnLine", "", "", "", "", "", "", "", "", "", "", _
                                "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", _
-                               "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "") = False Then
+                               "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "") = False Then
                 Return False
             End If
 
