@@ -63,7 +63,7 @@ Partial Public Module FuncoesDados
                                     ' An empty ECF text switches to contingency directly, jumping
                                     ' past the "modo emergencial" prompt, so the user is not
                                     ' asked.
-                                    If Trim(ComCLS.TextoCaixaECF) = "" Then ECF_OK = False : GoTo ContingenciaECF
+                                    If Strings.Trim(ComCLS.TextoCaixaECF) = "" Then ECF_OK = False : GoTo ContingenciaECF
                                     If ECF_OK = True Then If UsarECF.ImprimeRelatorioGerencialECF(Config.Config_Perifericos_Modelo_ECF, ComCLS.TextoCaixaECF, "CONFER. DE MESA", Config.ConfigEstado, ComCLS.comTempECF, Config.Config_Perifericos_Serie_ECF, Config.ConexaoDadosLocal, Config.Config_Data_Movimento_ECF, Config.CaixaNumero, ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja, Config.Config_Perifericos_Numero_ECF, , ComCLS.Verifica_GECF_Remoto) = False Then GoTo FimEmergencial
                                 End If
                                 Sleep(1500)
@@ -174,13 +174,13 @@ FimCancela:
                 ' Strips the list prefix "> " and adds a trailing space, so the space after the
                 ' entry is removed with it. Example: note "SEM SAL BEM PASSADO " with item "> SEM
                 ' SAL" becomes "BEM PASSADO ". Every occurrence is removed.
-                itemCondimento = Replace(itemCondimento, "> ", "") & Space(1)
+                itemCondimento = Strings.Replace(itemCondimento, "> ", "") & Space(1)
             End If
             ' When no product row was found, nothing is written and the call still counts as
             ' success.
             If IsNothing(itemCod) Then ok = True : GoTo Fim1
             If IsNothing(itemCount) Then ok = True : GoTo Fim1
-            If ProdutoCondimentoUpdate(Mesa, itemCount, Replace(ComCLS.Retorno1, itemCondimento, ""), itemCod, False) = True Then
+            If ProdutoCondimentoUpdate(Mesa, itemCount, Strings.Replace(ComCLS.Retorno1, itemCondimento, ""), itemCod, False) = True Then
                 ok = True : GoTo Fim1
             Else
                 ok = False : GoTo Fim1
@@ -207,7 +207,7 @@ Fim1:
                 Cmd += "," & C_numCampo(arzCount)
                 Cmd += "," & C_numCampo(arzCodigo)
                 If ComCLS.CampoOptional(Config.ConexaoDados, Cmd, , , "Observação") = False Then ok = False : GoTo Fim1
-                If SeVazio(ComCLS.Retorno1) = False Then itemCondimento = Trim(ComCLS.Retorno1) & Space(1) & itemCondimento
+                If SeVazio(ComCLS.Retorno1) = False Then itemCondimento = Strings.Trim(ComCLS.Retorno1) & Space(1) & itemCondimento
             End If
             If ComCLS.ProdutoCondimentoUpdate(Config.ConexaoDados, Mesa, arzCodigo, arzCount, itemCondimento) = True Then
                 ok = True

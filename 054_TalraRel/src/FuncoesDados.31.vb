@@ -276,8 +276,8 @@ Partial Module FuncoesDados
     Public Function PedidoCompleto(ByVal mEsa As String, ByVal Loja As String) As Boolean
         PedidoCompleto = False
         Try
-            Dim TesteCons As Data.DataSet
-            Dim TesteCons2 As Data.DataSet
+            Dim TesteCons As System.Data.DataSet
+            Dim TesteCons2 As System.Data.DataSet
             If RetornaConsulta(TesteCons, Config.ConexaoDados, "SELECT [Descrição] FROM [Grupo Subgrupo]" & _
                                " WHERE [Pedido Completo] = 1 AND [Grupo] = 'GRUPO'" & _
                                " ORDER BY [Descrição]", False) = False Then Exit Function

@@ -122,6 +122,18 @@ Partial Public Module FuncoesDados
         Return LOJAS
     End Function
 
+    Private m_FMCommunicator As ClassesMisterChefNet.FMCommunicator
+
+    Private ReadOnly Property FMCommunicator As ClassesMisterChefNet.FMCommunicator
+        Get
+            ' Created on first use, as NotaFiscalNFCe does.
+            If m_FMCommunicator Is Nothing Then
+                m_FMCommunicator = New ClassesMisterChefNet.FMCommunicator
+            End If
+            Return m_FMCommunicator
+        End Get
+    End Property
+
     Public Function VerificarStatusFiscalManager() As Boolean
         Try
             ' The service URL is read from the local database before each status check. A

@@ -77,6 +77,7 @@ Partial Public Module FuncoesDados
     Public IdentificaPelaDigital As Long
     Public ImpressoraEscolhida As String
     Public Lancar_Produtos As Boolean
+    Public TeclaPress_Vendas As Keys
     Public LicencaDataRenovacao As String
     Public Licenca_Atualizar As Boolean
     Public Licenca_Banco_FDLE As String

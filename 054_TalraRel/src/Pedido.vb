@@ -903,6 +903,43 @@ Public Class Pedido
     End Function
 
     ''' <summary>
+    ''' Header of the order that returns consigned goods (its items go in with TipoNota 7): a new
+    ''' order referring to codigoPedido, with this billed order's delivery address, dated now.
+    ''' Returns the new order's code, or 0 when the insert fails.
+    ''' </summary>
+    Public Function mtdCriarNotaDevolucaoConsignacao(ByVal codigoPedido As Integer, ByVal codigoLoja As Integer, ByVal codigoCliente As Integer) As Integer
+        Dim codigoCriado As Integer = 0
+
+        Try
+            Using cn As New SqlClient.SqlConnection(Config.ConexaoDados)
+                Using cmd As New SqlClient.SqlCommand("Execute PEDIDO_INSERT @Loja, @Cliente, 0, null, @PedidoOrigem, @Data, @Cep, @Logradouro, @Bairro, @Numero, @Complemento, @Cidade, @UF, null, @Data, @Operador, -1, @GuidVenda", cn)
+                    cmd.Parameters.AddWithValue("@Loja", codigoLoja)
+                    cmd.Parameters.AddWithValue("@Cliente", codigoCliente)
+                    cmd.Parameters.AddWithValue("@PedidoOrigem", codigoPedido)
+                    cmd.Parameters.AddWithValue("@Data", Now)
+                    cmd.Parameters.AddWithValue("@Cep", If(Me.Cep, CObj(DBNull.Value)))
+                    cmd.Parameters.AddWithValue("@Logradouro", If(Me.Logradouro, CObj(DBNull.Value)))
+                    cmd.Parameters.AddWithValue("@Bairro", If(Me.Bairro, CObj(DBNull.Value)))
+                    cmd.Parameters.AddWithValue("@Numero", If(Me.Numero, CObj(DBNull.Value)))
+                    cmd.Parameters.AddWithValue("@Complemento", If(Me.Complemento, CObj(DBNull.Value)))
+                    cmd.Parameters.AddWithValue("@Cidade", If(Me.Cidade, CObj(DBNull.Value)))
+                    cmd.Parameters.AddWithValue("@UF", If(Me.UF, CObj(DBNull.Value)))
+                    cmd.Parameters.AddWithValue("@Operador", Config.ConfigUsuarioNome)
+                    cmd.Parameters.AddWithValue("@GuidVenda", Me.GuidVenda.ToString)
+                    cn.Open()
+                    ' The procedure ends by selecting the new order's identity.
+                    codigoCriado = CInt(cmd.ExecuteScalar())
+                End Using
+            End Using
+        Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, "Pedido", ex.Message)
+            codigoCriado = 0
+        End Try
+
+        Return codigoCriado
+    End Function
+
+    ''' <summary>
     ''' Returns the item whose SeqItemPedido equals seqItem. When none matches, it returns a new
     ''' empty ItemPedido and never Nothing, so callers cannot test the result for Nothing. Itens
     ''' must already be loaded.
