@@ -6,6 +6,9 @@ Public Class FRM_Periodo
 
 #End Region
 
+    ' Dates the caller hands in; PageLoad puts them in the boxes.
+    Public DataInicial, DataFinal As String
+
     Private Sub FRM_Agrupamento_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             If PageLoad() = False Then CloseFRM()
@@ -14,7 +17,7 @@ Public Class FRM_Periodo
         End Try
     End Sub
 
-    Private Function PageLoad() As Boolean
+    Public Function PageLoad() As Boolean
         Dim sucesso As Boolean = False
         UsarCLS.RotinaErro = "PageLoad1"
         Try
@@ -23,6 +26,8 @@ Public Class FRM_Periodo
             LimpaTxtTela()
             LimpaeFoco(txtData2, True)
             LimpaeFoco(txtData1, True)
+            If DataInicial <> "" Then txtData1.Text = DataInicial
+            If DataFinal <> "" Then txtData2.Text = DataFinal
             sucesso = True
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)

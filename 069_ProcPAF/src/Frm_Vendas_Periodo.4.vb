@@ -25,6 +25,24 @@ Partial Public Class Frm_Vendas_Periodo
         SpedFiscal1.GerarEFD(arqName, CDate(itemDataUm), CDate(itemDataDois), CInt(Me._LojaSelecionada), itemPerfilSPED, ObjFiltros)
 
     End Function
+
+    ''' <summary>
+    ''' The EFD file of the period (itemDataUm to itemDataDois) for the selected store and profile,
+    ''' written by GerarSPEDFiscal. An empty arqName is named like the other PAF files (laudo, date
+    ''' and time under C:\Ms\MisterChefNet) and returned through arqName. Without filters every
+    ''' section the filters' constructor switches on is generated. True when the file was written.
+    ''' </summary>
+    Public Function FrmEFD(ByRef arqName As String, Optional ByVal ObjFiltros As ClasseSpedFiscalFiltros = Nothing, Optional ByVal ComProgresso As Boolean = False) As Boolean
+
+        If String.IsNullOrEmpty(arqName) Then
+            arqName = "C:\Ms\MisterChefNet\" & Configuracoes.Config.paf_laudo & Format(Now, "ddMMyyyyHHmmss") & ".txt"
+        End If
+
+        GerarSPEDFiscal(arqName, If(ObjFiltros, New ClasseSpedFiscalFiltros()), Nothing, Nothing, Nothing)
+
+        Return IO.File.Exists(arqName)
+
+    End Function
 #End Region
 
 #End Region

@@ -15,7 +15,7 @@ Public Class claItensMenuFiscal
         End Set
     End Property
 
-    Function RelatorioLeituraX(ByVal Controle) As Object
+    Function RelatorioLeituraX(Optional ByVal Controle = Nothing) As Object
 
         Try
 
@@ -587,7 +587,7 @@ Public Class claItensMenuFiscal
                     Dim EFD As New Frm_Vendas_Periodo
 
                     EFD.FrmLoad()
-                    CObj(EFD).FrmEFD(ECF)
+                    EFD.FrmEFD(ECF)
 
                 Else
                     FrmEvento()
@@ -693,6 +693,97 @@ Public Class claItensMenuFiscal
                     MsgBox("Erro ao imprimir relatório de parâmetros de configuração do PAF-ECF !", 16, "PAF-ECF")
                 End If
             End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Registro do PAF-ECF, total or partial stock: the stock records (E1/E2/E9) of the stock table
+    ''' file, as the stock items of the menu give them.
+    ''' </summary>
+    Public Function RelatorioPAFECFEstoque(ByVal Controle As Object, ByVal Parcial As Boolean) As Object
+        Return RelatorioTabelaEstoque(Controle, Parcial)
+    End Function
+
+    ''' <summary>
+    ''' The DAVs issued in the chosen period, written to DAVEmitidos.txt and signed.
+    ''' </summary>
+    Public Function ArquivoDAVEmitidos(ByVal Controle As Object) As Boolean
+        Try
+            Dim Linhas As String = ""
+            If Not TelaEscolhePeriodo() OrElse Not ListaDAVEmitidos(Linhas) Then
+                LimpaeFoco(Controle, False)
+                Exit Function
+            End If
+            FrmEvento()
+
+            Dim ECF As String = "C:\Ms\SelleRioNet\DAVEmitidos.txt"
+            If Not cComCLS.WriteFileIO(ECF, Linhas, True) Then
+                MsgBox("Erro ao gerar arquivo de DAV emitidos !", MsgBoxStyle.Critical, "PAF-ECF")
+                Exit Function
+            End If
+
+            Dim Ret As String = cSeg.PAFGeraEAD(ECF)
+            If Ret <> "" Then MsgBox(Ret)
+
+            ArquivoDAVEmitidos = True
+            MsgBox("O arquivo (" & ECF & ") foi gerado !", 64, Config.paf_nome)
+            LimpaeFoco(Controle, False)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The DAVs issued in the chosen period, printed on the ECF as a management report.
+    ''' </summary>
+    Public Function RelatorioDAVEmitidos(ByVal Controle As Object) As Boolean
+        Try
+            If UsarCLS.UsandoECF Then
+                Dim Linhas As String = ""
+                If Not TelaEscolhePeriodo() OrElse Not ListaDAVEmitidos(Linhas) Then
+                    LimpaeFoco(Controle, False)
+                    Exit Function
+                End If
+                FrmEvento()
+
+                If UsarECF.ImprimeRelatorioGerencialECF(Config.Config_Perifericos_Modelo_ECF, Linhas, "DAV EMITIDOS", Config.ConfigEstado, UsarCLS.comTempECF, Config.Config_Perifericos_Serie_ECF, Config.ConexaoDadosLocal, Config.Config_Data_Movimento_ECF, Config.CaixaNumero, UsarCLS.ConfigLoja, Config.Config_Perifericos_Numero_ECF, True, False, True, "") Then
+                    RelatorioDAVEmitidos = True
+                    LimpaeFoco(Controle, False)
+                Else
+                    MsgBox("Erro ao imprimir relatório de DAV emitidos !", 16, "PAF-ECF")
+                End If
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' One line per DAV registered in [DAV_EMITIDOS] whose quote was made in the chosen period:
+    ''' number, date, customer and value.
+    ''' </summary>
+    Private Function ListaDAVEmitidos(ByRef Linhas As String) As Boolean
+        Try
+            Using conn As New SqlClient.SqlConnection(Config.ConexaoDados)
+                conn.Open()
+                Using cmd As New SqlClient.SqlCommand("SELECT DISTINCT D.[id_dav], D.[NM_ADQUIRENTE], O.[DTCADASTRO], O.[TOTAL] FROM [DAV_EMITIDOS] D INNER JOIN [ORCAMENTO] O ON O.[ID_DAV] = D.[id_dav] WHERE O.[DTCADASTRO] >= @DataUm AND O.[DTCADASTRO] < @DataDois ORDER BY D.[id_dav]", conn)
+                    cmd.Parameters.AddWithValue("@DataUm", CDate(FuncaoPeriodoInicio))
+                    cmd.Parameters.AddWithValue("@DataDois", CDate(FuncaoPeriodoFinall).AddDays(1))
+                    Using dr As SqlClient.SqlDataReader = cmd.ExecuteReader()
+                        Do While dr.Read()
+                            Linhas += Format(dr("id_dav"), "0000000000") & " " & Format(dr("DTCADASTRO"), "dd/MM/yyyy") & " " & Left(dr("NM_ADQUIRENTE").ToString() & Space(20), 20) & " " & Format(dr("TOTAL"), "#,##0.00") & vbCrLf
+                        Loop
+                    End Using
+                End Using
+            End Using
+
+            If Linhas = "" Then
+                MsgBox("Nenhum DAV emitido no período !", MsgBoxStyle.Information, "PAF-ECF")
+                Exit Function
+            End If
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
