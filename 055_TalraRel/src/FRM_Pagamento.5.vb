@@ -9,20 +9,23 @@ Partial Public Class FRM_Pagamento
     ''' Finishes paying the current bill and returns True only when every step, fiscal and database,
     ''' has completed. In split mode each call settles one part and returns False while further
     ''' parts remain. Once past the EstouNoF2 check, every Exit Function passes through the Finally
-    ''' block at the end.
+    ''' block at the end. ModoBackGround, TEF and ValorCompletoTef go to the validation and drawer
+    ''' steps; guidVendaGravarTexto (the form's GuidVendaGravar when not given) keys the records.
+    ''' IDecf is the caller's ECF record id, kept as passed.
     ''' </summary>
-    Public Function FinallyPagamento(ByVal CartaoDeleta As Boolean) As Boolean
+    Public Function FinallyPagamento(ByVal CartaoDeleta As Boolean, Optional ByRef IDecf As String = Nothing, Optional ByVal ModoBackGround As Boolean = False, Optional ByVal guidVendaGravarTexto As String = Nothing, Optional ByVal ValorCompletoTef As Boolean = True, Optional ByVal TEF As Boolean = False) As Boolean
 
         Dim dtsDesdobraMesa As DataSet
         Dim TipoNegar As String
         Dim NegarTrocarForma As Boolean
 
         Dim ChecagemMesa As String
+        If String.IsNullOrEmpty(guidVendaGravarTexto) Then guidVendaGravarTexto = GuidVendaGravar.ToString
         ' Guards against re-entry while a payment is in progress. A nested call returns False
         ' without touching any state.
         If EstouNoF2 = False Then
             FinallyPagamento = False
-            UsarCLS.RotinaErro = "FinallyPagamento"
+            ComCLS.RotinaErro = "FinallyPagamento"
             Dim PontuouPorValor As Boolean
             Dim EncerrouECFOK As Boolean
             Dim ImprimeuCupom As Boolean
@@ -47,12 +50,12 @@ Partial Public Class FRM_Pagamento
 
                 ' In credit mode the subtotal is the sum of all tenders, so the total equals what
                 ' was typed and the change is zero. A zero or negative total is rejected.
-                If UsarCLS.FrmVenda = "Crédito" Then
+                If ComCLS.FrmVenda = "Crédito" Then
                     txtSubtotal.Text = FormataPreco(C_dblCampo(txtDinheiro.Text) + C_dblCampo(txtCheque.Text) + C_dblCampo(txtCartao.Text) + C_dblCampo(txtTicket.Text) + C_dblCampo(txtContraVale.Text) + C_dblCampo(txtAssinada.Text) + C_dblCampo(txtCortesia.Text))
                     txtTotal.Text = FormataPreco(txtSubtotal.Text)
                     txtTrocoDiferenca.Text = FormataPreco(0)
                     If C_dblCampo(txtTotal.Text) <= 0 Then
-                        MsgBox("Coloque o valor do crédito !", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
+                        MsgBox("Coloque o valor do crédito !", MsgBoxStyle.Exclamation, ComCLS.paf_nome)
                         Exit Function
                     End If
                 End If
@@ -65,7 +68,7 @@ Partial Public Class FRM_Pagamento
                         ObjFoco = "CARTAO"
                     End If
                     If C_dblCampo(txtCartao.Text) = 0 Then
-                        MsgBox("Coloque algum valor em cartão!", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
+                        MsgBox("Coloque algum valor em cartão!", MsgBoxStyle.Exclamation, ComCLS.paf_nome)
                         Exit Function
                     End If
                 ElseIf TipoOperacaoTEF = "CHEQUE" Then
@@ -74,25 +77,25 @@ Partial Public Class FRM_Pagamento
                         ObjFoco = "CHEQUE"
                     End If
                     If C_dblCampo(txtCheque.Text) = 0 Then
-                        MontaMsgBox("Coloque algum valor em cheque!", 2, UsarCLS.paf_nome)
+                        MontaMsgBox("Coloque algum valor em cheque!", 2, ComCLS.paf_nome)
                         Exit Function
                     End If
                 End If
                 ' Resetting QuantosF2 makes the operator start the two-step confirmation again.
-                If ValidaCamposGeral() = False Then
+                If ValidaCamposGeral(ModoBackGround, TEF) = False Then
                     QuantosF2 = 0
                     Exit Function
                 End If
 
                 ' Prepaid card sales skip the second confirmation by forcing QuantosF2 to 2.
-                If UsarCLS.FrmVenda = "Cartão" And UsarCLS.Config_Cartao_Pre_Pago = True Then QuantosF2 = 2
+                If ComCLS.FrmVenda = "Cartão" And ComCLS.Config_Cartao_Pre_Pago = True Then QuantosF2 = 2
 
                 ' Until QuantosF2 reaches 2, choosing cheque (when cheque data is required), card,
                 ' ticket, signed bill or courtesy returns False before anything is printed or
                 ' recorded.
                 If QuantosF2 < 2 Then
                     If EscolheuCheque = True Then
-                        If UsarCLS.Config_Conta_Pedir_Dados_Cheque = True Then
+                        If ComCLS.Config_Conta_Pedir_Dados_Cheque = True Then
                             FinallyPagamento = False
                             Exit Function
                         End If
@@ -103,9 +106,9 @@ Partial Public Class FRM_Pagamento
                     End If
                 End If
 
-                If UsarCLS.FrmVenda <> "Entrega" And UsarCLS.FrmVenda <> "Crédito" Then
-                    If UsarCLS.UsandoECF = False Then
-                        If UsarCLS.Config_Pedir_Dados_Consumidor_NFD = True And UsarCLS.FrmVenda <> "Balcão Touch" Then
+                If ComCLS.FrmVenda <> "Entrega" And ComCLS.FrmVenda <> "Crédito" Then
+                    If ComCLS.UsandoECF = False Then
+                        If ComCLS.Config_Pedir_Dados_Consumidor_NFD = True And ComCLS.FrmVenda <> "Balcão Touch" Then
                             If TelaProcuraClienteECFNFD() = False Then
                                 FinallyPagamento = False
                                 Exit Function
@@ -114,9 +117,9 @@ Partial Public Class FRM_Pagamento
                     Else
                         ' And binds tighter than Or, so consumer data is asked for on non-counter
                         ' sales, or on any sale under the special regime.
-                        If UsarCLS.Config_Pedir_Dados_Consumidor_ECF = True AndAlso (UsarCLS.FrmVenda <> "Balcão" And UsarCLS.FrmVenda <> "Balcão Touch" Or UsarCLS.Config_Vendas_Regime_Especial = True) Then
-                            If UsarCLS.FrmVenda = "Balcão Touch" Then
-                                If ReadConfig("Caixa", "ClienteCompleto", "0", UsarCLS.arqConfig) = "0" Then
+                        If ComCLS.Config_Pedir_Dados_Consumidor_ECF = True AndAlso (ComCLS.FrmVenda <> "Balcão" And ComCLS.FrmVenda <> "Balcão Touch" Or ComCLS.Config_Vendas_Regime_Especial = True) Then
+                            If ComCLS.FrmVenda = "Balcão Touch" Then
+                                If ReadConfig("Caixa", "ClienteCompleto", "0", ComCLS.arqConfig) = "0" Then
                                     ' On the touch counter the result of the client screen is
                                     ' ignored, so closing it does not stop the payment.
                                     TelaClienteTouchECFNFD()
@@ -132,15 +135,14 @@ Partial Public Class FRM_Pagamento
                         End If
                         ' If no document was entered, the [Caixa] "CPF ou CNPJ" default from the
                         ' config file is used.
-                        If CPFClienteECF = "" Then CPFClienteECF = UsarCLS.CampoRetornoINI("Caixa", "CPF ou CNPJ", "", UsarCLS.arqConfig)
+                        If ClienteEcfNfe.CPF = "" Then ClienteEcfNfe.CPF = ComCLS.CampoRetornoINI("Caixa", "CPF ou CNPJ", "", ComCLS.arqConfig)
 
                     End If
                 End If
 
-                If UsarCLS.Config_Perifericos_Display_Torre <> "" Then FrmDisplay()
+                If ComCLS.Config_Perifericos_Display_Torre <> "" Then FrmDisplay()
 
-                If GavetaDinheito(IO1, False) = False Then
-                End If
+                AbrirGaveta(TEF, ValorCompletoTef)
 
                 ' ControleGaveta runs on every outcome of both checks. When the change check
                 ' fails, focus goes back to the cash field.
@@ -159,9 +161,9 @@ Partial Public Class FRM_Pagamento
                 ' ValorComServico is False only for "Cartão" or "Mesa" sales with the service
                 ' charge enabled. Example: "Mesa" with Cobrar_Servico True gives False, while
                 ' "Balcão" gives True.
-                If InStr(UsarCLS.FrmVenda, "Cartão") = 0 And InStr(UsarCLS.FrmVenda, "Mesa") = 0 Then
+                If InStr(ComCLS.FrmVenda, "Cartão") = 0 And InStr(ComCLS.FrmVenda, "Mesa") = 0 Then
                     ValorComServico = True
-                ElseIf UsarCLS.Config_Vendas_Cobrar_Servico = False Then
+                ElseIf ComCLS.Config_Vendas_Cobrar_Servico = False Then
                     ValorComServico = True
                 Else
                     ValorComServico = False
@@ -169,30 +171,30 @@ Partial Public Class FRM_Pagamento
 
                 ' FrmBalcao marks a counter sale opened without a screen coupon. The Finally block
                 ' uses it to decide whether to cancel the order.
-                If InStr(UsarCLS.FrmVenda, "Balcão") <> 0 Then
-                    If C_dblCampo(UsarCLS.CupomTelaBalcao) = 0 Then
+                If InStr(ComCLS.FrmVenda, "Balcão") <> 0 Then
+                    If C_dblCampo(ComCLS.CupomTelaBalcao) = 0 Then
                         FrmBalcao = True
                     End If
                 End If
 
-                If UsarCLS.NumeroContaLocaliza(UsarCLS.FrmVenda, UsarCLS.ConexaoDados, arzNumero, nPessoasCartao, txtDesconto.Text, ValorComServico, UsarCLS.ConfigUsuarioNome, ValorComplementoConsumo, arzImprime, UsarCLS.UsandoECF, ExibeTextoPagamento(), UsarCLS.TerminalNumero, UsarCLS.ConfigEstado, ECF_OK, UsarCLS.Config_Conta_Imprime_Cupom_Senha_Expandido, TemBNF()) = False Then
+                If ComCLS.NumeroContaLocaliza(ComCLS.FrmVenda, ComCLS.ConexaoDados, arzNumero, nPessoasCartao, txtDesconto.Text, ValorComServico, ComCLS.ConfigUsuarioNome, ValorComplementoConsumo, arzImprime, ComCLS.UsandoECF, ExibeTextoPagamento(), ComCLS.TerminalNumero, ComCLS.ConfigEstado, ECF_OK, ComCLS.Config_Conta_Imprime_Cupom_Senha_Expandido, TemBNF(), guidVendaGravarTexto) = False Then
                     FinallyPagamento = False
                     Exit Function
                 End If
 
-                If InStr(UsarCLS.FrmVenda, "Balcão") <> 0 Then
-                    If UsarCLS.Config_Balcao_Imprimir_Tickets_1_a_1 = True Then
-                        If UsarCLS.ticket1a1(UsarCLS.ConexaoDados, arzNumero, UsarCLS.TerminalNumero, UsarCLS.ConfigLoja, True, UsarCLS.ConfigUsuarioNome) = False Then
+                If InStr(ComCLS.FrmVenda, "Balcão") <> 0 Then
+                    If ComCLS.Config_Balcao_Imprimir_Tickets_1_a_1 = True Then
+                        If ComCLS.ticket1a1(ComCLS.ConexaoDados, arzNumero, ComCLS.TerminalNumero, ComCLS.ConfigLoja, True, ComCLS.ConfigUsuarioNome) = False Then
                             FinallyPagamento = False
                             Exit Function
                         End If
                     End If
-                    If UsarCLS.TextoCaixaECF <> "" Then Ticket1a1NoECF()
-                    If C_dblCampo(UsarCLS.CupomTelaBalcao) = 0 Then
+                    If ComCLS.TextoCaixaECF <> "" Then Ticket1a1NoECF()
+                    If C_dblCampo(ComCLS.CupomTelaBalcao) = 0 Then
                         passouF3 = True
                         ' passouF3 is set before this call so that a failure here or later still
                         ' makes the Finally block call DesencerrarPedido for the order.
-                        If UsarCLS.FinalizaImprimePedido(UsarCLS.ConexaoDados, arzNumero, True, 6, UsarCLS.Config_Conta_Imprime_Cupom_Senha_Expandido, UsarCLS.Config_Vendas_Nao_Imprimir_ProdutosF3, UsarCLS.TerminalNumero, UsarCLS.FrmVenda, UsarCLS.UsandoTouch, "", "", "", "", "", "", False, False, UsarCLS.ConfigUsuarioNome, UsarCLS.ConfigLoja, True, UsarCLS.ComPrint, UsarCLS.CupomPgto, 0, 0, UsarCLS.NomeTelaBalcao) = False Then
+                        If ComCLS.FinalizaImprimePedido(ComCLS.ConexaoDados, arzNumero, True, 6, ComCLS.Config_Conta_Imprime_Cupom_Senha_Expandido, ComCLS.Config_Vendas_Nao_Imprimir_ProdutosF3, ComCLS.TerminalNumero, ComCLS.FrmVenda, ComCLS.UsandoTouch, "", "", "", "", "", "", False, False, ComCLS.ConfigUsuarioNome, ComCLS.ConfigLoja, True, ComCLS.ComPrint, ComCLS.CupomPgto, 0, 0, ComCLS.NomeTelaBalcao) = False Then
                             FinallyPagamento = False
                             Exit Function
                         End If
@@ -201,17 +203,17 @@ Partial Public Class FRM_Pagamento
 
                 ' Runs in prevention mode (last argument False) before any fiscal output. The
                 ' Finally block repeats it in error mode when recording fails.
-                If UsarCLS.CupomDuplicadoPrevine(UsarCLS.ConexaoDadosLocal, UsarCLS.ConexaoDados, UsarCLS.CupomPgto, UsarCLS.CaixaNumero, UsarCLS.ConfigDataCaixa, UsarCLS.ConfigLoja, "RECEBIMENTO PREVINE DUPLICIDADE", False, CPFClienteECF, arzNumero, NumeroNFD, False) = False Then
+                If ComCLS.CupomDuplicadoPrevine(ComCLS.ConexaoDadosLocal, ComCLS.ConexaoDados, ComCLS.CupomPgto, ComCLS.CaixaNumero, ComCLS.ConfigDataCaixa, ComCLS.ConfigLoja, "RECEBIMENTO PREVINE DUPLICIDADE", False, ClienteEcfNfe.CPF, arzNumero, NumeroNFD, False, guidVendaGravarTexto) = False Then
                     FinallyPagamento = False
                     Exit Function
                 End If
 
-                If UsarCLS.FrmVenda = "Crédito" Then
+                If ComCLS.FrmVenda = "Crédito" Then
                     ' TEF runs only with an ECF, a TEF licence and a configured TipoTEF. An
                     ' approval sets the flags that PagamentoDefine receives.
-                    If C_dblCampo(txtCartao.Text) <> 0 And TipoOperacaoTEF = "CARTAO" And UsarCLS.UsandoECF = True And Licenca_TEF And TipoTEF <> "" Then
+                    If C_dblCampo(txtCartao.Text) <> 0 And TipoOperacaoTEF = "CARTAO" And ComCLS.UsandoECF = True And Licenca_TEF And TipoTEF <> "" Then
                         If ECF_OK = True Then
-                            If PagamentoTEF(CartaoArray(1).Credito, TipoTEF, TipoOperacaoTEF, txtCartao.Text, Me, PwAprovacaoTEF, txtCartao, txtTotal.Text, UsarCLS.ConfigEstado) = True Then
+                            If PagamentoTEF(CartoesCredito(0).Credito, TipoTEF, TipoOperacaoTEF, txtCartao.Text, Me, lblAprovacaoTEF, txtCartao, txtTotal.Text, ComCLS.ConfigEstado) = True Then
                                 EncerrouECFOK = True
                                 ImprimeuCupom = True
                             Else
@@ -221,12 +223,12 @@ Partial Public Class FRM_Pagamento
                             ' When the transaction came back as a cheque, the amount moves from
                             ' the card field to the cheque field. When no installments exist, a
                             ' single installment dated today is created.
-                            If CartaoArray(1).Credito = "CHEQUE" Then
+                            If CartoesCredito(0).Credito = "CHEQUE" Then
                                 txtCheque.Text = FormataPreco(C_dblCampo(txtCheque.Text) + C_dblCampo(txtCartao.Text))
                                 EmBranco(txtCartao)
                                 If C_dblCampo(ChequeParcelaQTDE) = 0 Then
                                     ChequeParcelaQTDE = 1
-                                    ChequeArray(1).ChequeVcto = UsarCLS.CDate2(Now(), False)
+                                    ChequeArray(1).ChequeVcto = Converters.CDate2(Now(), False)
                                     ChequeArray(1).ChequeValor = txtCheque.Text
                                     FrmEvento()
                                 End If
@@ -239,7 +241,7 @@ Partial Public Class FRM_Pagamento
                     If ImprimirTEF = True Then
                         'imprimir na impressora do tef
                         Dim Doc_TEF As String
-                        If UsarCLS.Config_Perifericos_TEF_Dedicado = False Then
+                        If ComCLS.Config_Perifericos_TEF_Dedicado = False Then
                             ' Non-dedicated TEF reads its reply file named after the terminal
                             ' padded to three digits. Example: terminal 7 gives "INTPOS.007".
                             ' Dedicated TEF uses the NSU and the till number instead, such as
@@ -248,17 +250,17 @@ Partial Public Class FRM_Pagamento
                         Else
                             ' With a zero NSU there is no receipt to print or confirm, so this
                             ' step is skipped.
-                            If UsarCLS.C_dblCampo(NSU) = 0 Then
+                            If C_dblCampo(NSU) = 0 Then
                                 GoTo SaltaFuncaoTEF
                             End If
-                            Doc_TEF = UsarTEF.Config_Caminho_TEF & NSU & "." & UsarCLS.Formata_Numero_Fixo(UsarCLS.CaixaNumero, 3, 0)
+                            Doc_TEF = UsarTEF.Config_Caminho_TEF & NSU & "." & Converters.Formata_Numero_Fixo(ComCLS.CaixaNumero, 3, 0)
                         End If
 
-                        If UsarECF.ImprimeTEFADMECF(UsarCLS.Config_Perifericos_Modelo_ECF, Doc_TEF, UsarTEF.Config_Vias_TEF, UsarCLS.CaixaNumero, UsarCLS.ComPAF, UsarCLS.ConexaoDadosLocal, UsarCLS.Config_Perifericos_Serie_ECF, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.ConfigLoja, UsarCLS.Config_Perifericos_Numero_ECF) = True Then
+                        If UsarECF.ImprimeTEFADMECF(ComCLS.Config_Perifericos_Modelo_ECF, Doc_TEF, UsarTEF.Config_Vias_TEF, ComCLS.CaixaNumero, ComCLS.comTempECF, ComCLS.ConexaoDadosLocal, ComCLS.Config_Perifericos_Serie_ECF, ComCLS.Config_Data_Movimento_ECF, ComCLS.ConfigLoja, ComCLS.Config_Perifericos_Numero_ECF) = True Then
                             Sleep(500)
-                            UsarTEF.Confirma_TEF(False, TipoTEF, CartaoArray(1).Credito, NSU)
+                            UsarTEF.Confirma_TEF(False, TipoTEF, CartoesCredito(0).Credito, NSU)
                         Else
-                            UsarTEF.Nao_Confirma_TEF(TipoTEF, CartaoArray(1).Credito, NSU)
+                            UsarTEF.Nao_Confirma_TEF(TipoTEF, CartoesCredito(0).Credito, NSU)
                             FrmDesbloqueia()
                             If UsarTEF.Resposta_Negativa_TEF <> "" Then
                                 FrmEvento()
@@ -268,29 +270,29 @@ Partial Public Class FRM_Pagamento
                             End If
                             FinallyPagamento = False
                             EstouNoF2 = False
-                            PwAprovacaoTEF.Visible = False
+                            lblAprovacaoTEF.Visible = False
                             FrmEvento()
                             ImprimirTEF = False
                             Exit Function
                         End If
                     End If
-                    If UsarCLS.UsandoECF Then
+                    If ComCLS.UsandoECF Then
                         ' State "AL" records the credit as a non-fiscal receipt split by tender.
                         ' Other states record the full total as a cash supply.
-                        If UsarCLS.ConfigEstado = "AL" Then
-                            If UsarECF.ImprimeRecebimentoNaoFiscal(UsarCLS.Config_Perifericos_Modelo_ECF, UsarCLS.Config_Perifericos_Serie_ECF, UsarCLS.ComPAF, UsarCLS.ConexaoDadosLocal, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.CaixaNumero, UsarCLS.ConfigLoja, UsarCLS.Config_Perifericos_Numero_ECF, UsarCLS.ConfigEstado, OriginalDinheiro, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, txtCortesia.Text) = False Then
+                        If ComCLS.ConfigEstado = "AL" Then
+                            If UsarECF.ImprimeRecebimentoNaoFiscal(ComCLS.Config_Perifericos_Modelo_ECF, ComCLS.Config_Perifericos_Serie_ECF, ComCLS.comTempECF, ComCLS.ConexaoDadosLocal, ComCLS.Config_Data_Movimento_ECF, ComCLS.CaixaNumero, ComCLS.ConfigLoja, ComCLS.Config_Perifericos_Numero_ECF, ComCLS.ConfigEstado, OriginalDinheiro, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, txtCortesia.Text) = False Then
                                 GoTo Finallysu
                             End If
                         Else
-                            If UsarECF.SuprimentoImprimeECF(UsarCLS.Config_Perifericos_Modelo_ECF, txtTotal.Text, "DINHEIRO", UsarCLS.Config_Perifericos_Serie_ECF, UsarCLS.ComPAF, UsarCLS.ConexaoDadosLocal, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.CaixaNumero, UsarCLS.ConfigLoja, UsarCLS.Config_Perifericos_Numero_ECF, UsarCLS.ConfigEstado) = False Then
+                            If UsarECF.SuprimentoImprimeECF(ComCLS.Config_Perifericos_Modelo_ECF, txtTotal.Text, "DINHEIRO", ComCLS.Config_Perifericos_Serie_ECF, ComCLS.comTempECF, ComCLS.ConexaoDadosLocal, ComCLS.Config_Data_Movimento_ECF, ComCLS.CaixaNumero, ComCLS.ConfigLoja, ComCLS.Config_Perifericos_Numero_ECF, ComCLS.ConfigEstado) = False Then
                                 GoTo Finallysu
                             End If
                         End If
                     End If
 
-                    If UsarCLS.ImprimeCredito(UsarCLS.ConexaoDados, "CAIXA", UsarCLS.arqConfig, ModuloClienteCodigo, UsarCLS.ConfigUsuarioNome, txtTotal.Text, ModuloClienteLoja) = True Then
-                        If UsarCLS.UsandoECF = True And UsarCLS.TextoCaixaECF <> "" Then
-                            If UsarECF.ImprimeRelatorioGerencialECF(UsarCLS.Config_Perifericos_Modelo_ECF, UsarCLS.TextoCaixaECF, "CRED. ASSINADA", UsarCLS.ConfigEstado, UsarCLS.ComPAF, UsarCLS.Config_Perifericos_Serie_ECF, UsarCLS.ConexaoDadosLocal, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.CaixaNumero, UsarCLS.ConfigLoja, UsarCLS.Config_Perifericos_Numero_ECF, True) = False Then
+                    If ComCLS.ImprimeCredito(ComCLS.ConexaoDados, "CAIXA", ComCLS.arqConfig, ModuloClienteCodigo, ComCLS.ConfigUsuarioNome, txtTotal.Text, ModuloClienteLoja) = True Then
+                        If ComCLS.UsandoECF = True And ComCLS.TextoCaixaECF <> "" Then
+                            If UsarECF.ImprimeRelatorioGerencialECF(ComCLS.Config_Perifericos_Modelo_ECF, ComCLS.TextoCaixaECF, "CRED. ASSINADA", ComCLS.ConfigEstado, ComCLS.comTempECF, ComCLS.Config_Perifericos_Serie_ECF, ComCLS.ConexaoDadosLocal, ComCLS.Config_Data_Movimento_ECF, ComCLS.CaixaNumero, ComCLS.ConfigLoja, ComCLS.Config_Perifericos_Numero_ECF, True, ComCLS.Verifica_GECF_Remoto) = False Then
                                 GoTo Finallysu
                             End If
                             ECF_OK = True
@@ -324,7 +326,7 @@ Finallysucess:
                     ' The credit is posted to the client's current account with the balance from
                     ' ArrayFiado(1). Commission and signed-bill receipts are then skipped by
                     ' jumping to DefinePagamento.
-                    If UsarCLS.ContaCorrenteInsert(UsarCLS.ConexaoDados, Now(), UsarCLS.ConfigDataCaixa, ModuloClienteCodigo, txtTotal.Text, 0, ArrayFiado(1).Saldo, UsarCLS.CupomPgto, UsarCLS.CaixaNumero, UsarCLS.ConfigLoja, ModuloClienteLoja, UsarCLS.ConfigPeriodo, False, UsarCLS.ConfigCxUnificado, "", UsarCLS.Config_Data_Movimento_ECF, False, UsarCLS.NumeroBNF) = False Then
+                    If ComCLS.ContaCorrenteInsert(ComCLS.ConexaoDados, Now(), ComCLS.ConfigDataCaixa, ModuloClienteCodigo, txtTotal.Text, 0, ArrayFiado(1).Saldo, ComCLS.CupomPgto, ComCLS.CaixaNumero, ComCLS.ConfigLoja, ModuloClienteLoja, ComCLS.ConfigPeriodo, False, ComCLS.ConfigCxUnificado, "", ComCLS.Config_Data_Movimento_ECF, False, ComCLS.NumeroBNF) = False Then
                         FalhouGravacao = True
                         Exit Function
                     End If
@@ -342,7 +344,7 @@ Finallysucess:
                     ' Only parts with [Encerrado] = 0 are read. DESC applies only to [Cartão], so
                     ' row 0 is always the open part with the lowest [Contador], and that is the
                     ' part paid in this call.
-                    dtsDesdobraMesa = UsarCLS.RetornaDataSet(UsarCLS.ConexaoDados, "SELECT * FROM [Divide Cupom] WHERE [Mesa] = " & UsarCLS.C_numCampo(arzNumero, False) & " AND [Encerrado] = 0 ORDER BY [Contador], [Cartão] DESC", False)
+                    dtsDesdobraMesa = ComCLS.RetornaDataSet(ComCLS.ConexaoDados, "SELECT * FROM [Divide Cupom] WHERE [Mesa] = " & ComCLS.C_numCampo(arzNumero, False) & " AND [Encerrado] = 0 ORDER BY [Contador], [Cartão] DESC", False)
                     If dtsDesdobraMesa.Tables(0).Rows.Count > 0 Then
                         Varios_ECF = True
                     Else
@@ -367,11 +369,11 @@ Finallysucess:
                             ' plus the bill discount, so the total equals this part's value.
                             ' Example: subtotal 90, service 10, parts 60 and 40, no discount:
                             ' paying the 60 part gives a discount of 40 and a total of 60.
-                            If UsarCLS.ProcuraCampoBD("Valor", "Desconto", UsarCLS.ConexaoDados, "SELECT SUM(Valor) 'Valor', [Desconto] FROM [Divide Cupom] WHERE [Contador] NOT IN (" & dtsDesdobraMesa.Tables(0).Rows(0).Item("Contador") & ") AND [Mesa] = " & UsarCLS.C_numCampo(arzNumero, False) & " GROUP BY [Desconto]", False) = False Then
-                                MsgBox("Erro ao calcular desconto !", MsgBoxStyle.Critical, UsarCLS.paf_nome)
+                            If ComCLS.ProcuraCampoBD("Valor", "Desconto", ComCLS.ConexaoDados, "SELECT SUM(Valor) 'Valor', [Desconto] FROM [Divide Cupom] WHERE [Contador] NOT IN (" & dtsDesdobraMesa.Tables(0).Rows(0).Item("Contador") & ") AND [Mesa] = " & ComCLS.C_numCampo(arzNumero, False) & " GROUP BY [Desconto]", False) = False Then
+                                MsgBox("Erro ao calcular desconto !", MsgBoxStyle.Critical, ComCLS.paf_nome)
                                 Exit Function
                             End If
-                            txtDesconto.Text = FormataPreco(C_dblCampo(UsarCLS.Retorno1) + C_dblCampo(UsarCLS.Retorno2))
+                            txtDesconto.Text = FormataPreco(C_dblCampo(ComCLS.Retorno1) + C_dblCampo(ComCLS.Retorno2))
                             txtTotal.Text = FormataPreco(C_dblCampo(txtSubtotal.Text) + C_dblCampo(txtServico.Text) - C_dblCampo(txtDesconto.Text))
                             FrmTroco()
                             Call Application.DoEvents()
@@ -393,17 +395,16 @@ Finallysucess:
                                 End If
                                 If NegarTrocarForma = True Then
                                     Dim RespostaSupervisor As String
-                                    RespostaSupervisor = MsgBox("Trocar a forma de pagamento " & dtsDesdobraMesa.Tables(0).Rows(0).Item("Tipo Pagamento") & " por " & TipoNegar & " ?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, UsarCLS.paf_nome)
+                                    RespostaSupervisor = MsgBox("Trocar a forma de pagamento " & dtsDesdobraMesa.Tables(0).Rows(0).Item("Tipo Pagamento") & " por " & TipoNegar & " ?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, ComCLS.paf_nome)
                                     ' Cancel aborts. No keeps the planned type. Yes stores the new
-                                    ' type and rebuilds CartaoArray from every part, with row n
-                                    ' going to index n + 1.
+                                    ' type and rebuilds the card list from every part, in row order.
                                     If RespostaSupervisor = MsgBoxResult.Cancel Then
                                         FinallyPagamento = False
                                         Exit Function
                                     ElseIf RespostaSupervisor = MsgBoxResult.Yes Then
 
-                                        If UpdateTipoPgtoDivideECF(UsarCLS.ConexaoDados, arzNumero, dtsDesdobraMesa.Tables(0).Rows(0).Item("Contador"), TipoNegar) = False Then
-                                            MsgBox("Erro ao trocar forma de pagamento !", MsgBoxStyle.Critical, UsarCLS.paf_nome)
+                                        If UpdateTipoPgtoDivideECF(ComCLS.ConexaoDados, arzNumero, dtsDesdobraMesa.Tables(0).Rows(0).Item("Contador"), TipoNegar) = False Then
+                                            MsgBox("Erro ao trocar forma de pagamento !", MsgBoxStyle.Critical, ComCLS.paf_nome)
                                             Exit Function
                                         End If
 
@@ -411,14 +412,17 @@ Finallysucess:
                                         Dim ObjDivide As DataSet
                                         Dim ID As Integer
                                         ObjDivide = New DataSet
-                                        ObjDivide = UsarCLS.RetornaDataSet(UsarCLS.ConexaoDados, "SELECT * FROM [Divide Cupom] WHERE Mesa = " & UsarCLS.C_numCampo(arzNumero, False) & " ORDER BY [Contador]", False)
+                                        ObjDivide = ComCLS.RetornaDataSet(ComCLS.ConexaoDados, "SELECT * FROM [Divide Cupom] WHERE Mesa = " & ComCLS.C_numCampo(arzNumero, False) & " ORDER BY [Contador]", False)
+                                        CartoesCredito = New List(Of CartaoCredito)()
                                         For ID = 0 To ObjDivide.Tables(0).Rows.Count - 1
-                                            CartaoArray(ID + 1).CartaoCod = ObjDivide.Tables(0).Rows(ID).Item("Código Pagamento")
-                                            CartaoArray(ID + 1).CartaoNome = ObjDivide.Tables(0).Rows(ID).Item("Tipo Pagamento")
-                                            CartaoArray(ID + 1).CartaoValor = ObjDivide.Tables(0).Rows(ID).Item("Valor")
-                                            CartaoArray(ID + 1).Credito = ObjDivide.Tables(0).Rows(ID).Item("Tipo Cartão")
+                                            Dim cartao As New CartaoCredito()
+                                            cartao.CartaoCod = ObjDivide.Tables(0).Rows(ID).Item("Código Pagamento")
+                                            cartao.CartaoNome = ObjDivide.Tables(0).Rows(ID).Item("Tipo Pagamento")
+                                            cartao.CartaoValor = ObjDivide.Tables(0).Rows(ID).Item("Valor")
+                                            cartao.Credito = ObjDivide.Tables(0).Rows(ID).Item("Tipo Cartão")
+                                            CartoesCredito.Add(cartao)
                                         Next
-                                        If AddCartoesTicketsEscolhidos(ListViewCartaoTicket, "Cartão") = False Then
+                                        If AddCartoesTicketsEscolhidos(ListViewCartaoTicket, "Cartão", False) = False Then
                                             FinallyPagamento = False
                                             Exit Function
                                         End If
@@ -431,22 +435,22 @@ Finallysucess:
                         ' The cash amount captured here is what the ECF calls below receive.
                         OriginalDinheiro = txtDinheiro.Text
 
-                        If C_dblCampo(txtCartao.Text) > 0 And TipoOperacaoTEF = "CARTAO" And UsarCLS.UsandoECF = True And Licenca_TEF = True And TipoTEF <> "" And UsarCLS.FrmVenda <> "Entrega" Then
+                        If C_dblCampo(txtCartao.Text) > 0 And TipoOperacaoTEF = "CARTAO" And ComCLS.UsandoECF = True And Licenca_TEF = True And TipoTEF <> "" And ComCLS.FrmVenda <> "Entrega" Then
                             ' In split mode the card type comes from this part's row. Outside
-                            ' split mode it comes from CartaoArray(1).
-                            If PagamentoTEF(dtsDesdobraMesa.Tables(0).Rows(0).Item("Tipo Cartão"), TipoTEF, TipoOperacaoTEF, txtCartao.Text, Me, PwAprovacaoTEF, txtCartao, txtTotal.Text, UsarCLS.ConfigEstado) = True Then
+                            ' split mode it comes from CartoesCredito(0).
+                            If PagamentoTEF(dtsDesdobraMesa.Tables(0).Rows(0).Item("Tipo Cartão"), TipoTEF, TipoOperacaoTEF, txtCartao.Text, Me, lblAprovacaoTEF, txtCartao, txtTotal.Text, ComCLS.ConfigEstado) = True Then
                                 EncerrouECFOK = True
                                 ImprimeuCupom = True
                             Else
                                 FinallyPagamento = False
                                 Exit Function
                             End If
-                            If CartaoArray(1).Credito = "CHEQUE" Then
+                            If CartoesCredito(0).Credito = "CHEQUE" Then
                                 txtCheque.Text = FormataPreco(C_dblCampo(txtCheque.Text) + C_dblCampo(txtCartao.Text))
                                 txtCartao.Text = ""
                                 If C_dblCampo(ChequeParcelaQTDE) = 0 Then
                                     ChequeParcelaQTDE = 1
-                                    ChequeArray(1).ChequeVcto = UsarCLS.CDate2(Now(), False)
+                                    ChequeArray(1).ChequeVcto = Converters.CDate2(Now(), False)
                                     ChequeArray(1).ChequeValor = txtCheque.Text
                                     Call Application.DoEvents()
                                 End If
@@ -455,21 +459,21 @@ Finallysucess:
 
                     Else
 
-                        If C_dblCampo(txtCartao.Text) > 0 And TipoOperacaoTEF = "CARTAO" And UsarCLS.UsandoECF = True And Licenca_TEF = True And TipoTEF <> "" And UsarCLS.FrmVenda <> "Entrega" Then
+                        If C_dblCampo(txtCartao.Text) > 0 And TipoOperacaoTEF = "CARTAO" And ComCLS.UsandoECF = True And Licenca_TEF = True And TipoTEF <> "" And ComCLS.FrmVenda <> "Entrega" Then
 
-                            If PagamentoTEF(CartaoArray(1).Credito, TipoTEF, TipoOperacaoTEF, txtCartao.Text, Me, PwAprovacaoTEF, txtCartao, txtTotal.Text, UsarCLS.ConfigEstado) = True Then
+                            If PagamentoTEF(CartoesCredito(0).Credito, TipoTEF, TipoOperacaoTEF, txtCartao.Text, Me, lblAprovacaoTEF, txtCartao, txtTotal.Text, ComCLS.ConfigEstado) = True Then
                                 EncerrouECFOK = True
                                 ImprimeuCupom = True
                             Else
                                 FinallyPagamento = False
                                 Exit Function
                             End If
-                            If CartaoArray(1).Credito = "CHEQUE" Then
+                            If CartoesCredito(0).Credito = "CHEQUE" Then
                                 txtCheque.Text = FormataPreco(C_dblCampo(txtCheque.Text) + C_dblCampo(txtCartao.Text))
                                 txtCartao.Text = ""
                                 If C_dblCampo(ChequeParcelaQTDE) = 0 Then
                                     ChequeParcelaQTDE = 1
-                                    ChequeArray(1).ChequeVcto = UsarCLS.CDate2(Now(), False)
+                                    ChequeArray(1).ChequeVcto = Converters.CDate2(Now(), False)
                                     ChequeArray(1).ChequeValor = txtCheque.Text
                                     Call Application.DoEvents()
                                 End If
@@ -481,15 +485,15 @@ Finallysucess:
 
                 ' Deliveries print no coupon here. The COO already stored on the order's
                 ' [Movimentação] row is reused, and a missing row aborts.
-                If UsarCLS.FrmVenda = "Entrega" Then
-                    If UsarCLS.ProcuraCampoBD1("COO", UsarCLS.ConexaoDados, "SELECT [COO] FROM [Movimentação] WHERE [Mesa] = " & UsarCLS.C_numCampo(arzNumero, False), False) Then
-                        arzCOOUsado = UsarCLS.Retorno1
+                If ComCLS.FrmVenda = "Entrega" Then
+                    If ComCLS.ProcuraCampoBD1("COO", ComCLS.ConexaoDados, "SELECT [COO] FROM [Movimentação] WHERE [Mesa] = " & ComCLS.C_numCampo(arzNumero, False), False) Then
+                        arzCOOUsado = ComCLS.Retorno1
                         GoTo Finallycompachados
                     Else
                         FinallyPagamento = False
                         Exit Function
                     End If
-                ElseIf UsarCLS.UsandoECF = True Then
+                ElseIf ComCLS.UsandoECF = True Then
                     Dim ValorASubtrair As Decimal = 0
                     Dim Negativo As Boolean = False
                     ' Subtracao is what was paid above the net goods value (subtotal minus
@@ -515,16 +519,16 @@ Finallysucess:
 
                     Dim TextoCupom As String
 
-                    TextoCupom = UsarCLS.ExpandidoECF(UsarCLS.Config_Perifericos_Modelo_ECF, CupomRodapeECF(), "<e>", "")
+                    TextoCupom = ComCLS.ExpandidoECF(ComCLS.Config_Perifericos_Modelo_ECF, CupomRodapeECF(), "<e>", "")
 
                     ' For non-counter sales or the special regime, COO and CCF are read before the
                     ' coupon is emitted and are passed to EmiteCupomECF. Counter sales read COO
                     ' afterwards at EsperandoCOO.
-                    If UsarCLS.Config_Vendas_Regime_Especial = True Or InStr(UsarCLS.FrmVenda, "Balcão") = 0 Then
+                    If ComCLS.Config_Vendas_Regime_Especial = True Or InStr(ComCLS.FrmVenda, "Balcão") = 0 Then
 ChecandoCOO:
-                        If UsarECF.ChecaCOOECF(UsarCLS.Config_Perifericos_Modelo_ECF, False, False) = True Then
+                        If UsarECF.ChecaCOOECF(ComCLS.Config_Perifericos_Modelo_ECF, False, False) = True Then
                             arzCOOUsado = UsarECF.RetornoTexto
-                        ElseIf InStr(UsarCLS.FrmVenda, "Balcão") = 0 OrElse UsarCLS.Config_Vendas_Regime_Especial = True Then
+                        ElseIf InStr(ComCLS.FrmVenda, "Balcão") = 0 OrElse ComCLS.Config_Vendas_Regime_Especial = True Then
                             GoTo ErroEmiteCupom
                         ElseIf ECF_OK = True Then
                             GoTo ErroEncerraCupom
@@ -532,9 +536,9 @@ ChecandoCOO:
                             GoTo ImprimindoNFD
                         End If
 
-                        If UsarECF.ChecaCCFECF(UsarCLS.Config_Perifericos_Modelo_ECF, False, False) = True Then
+                        If UsarECF.ChecaCCFECF(ComCLS.Config_Perifericos_Modelo_ECF, False, False) = True Then
                             arzCCFUsado = UsarECF.RetornoTexto
-                        ElseIf InStr(UsarCLS.FrmVenda, "Balcão") = 0 OrElse UsarCLS.Config_Vendas_Regime_Especial = True Then
+                        ElseIf InStr(ComCLS.FrmVenda, "Balcão") = 0 OrElse ComCLS.Config_Vendas_Regime_Especial = True Then
                             GoTo ErroEmiteCupom
                         ElseIf ECF_OK = True Then
                             GoTo ErroEncerraCupom
@@ -546,19 +550,19 @@ ChecandoCOO:
                     ' For a counter sale outside the special regime the coupon is only closed
                     ' here. When the ECF is already known to have failed, the sale goes straight
                     ' to the substitute note.
-                    If InStr(UsarCLS.FrmVenda, "Balcão") <> 0 AndAlso UsarCLS.Config_Vendas_Regime_Especial = False Then
+                    If InStr(ComCLS.FrmVenda, "Balcão") <> 0 AndAlso ComCLS.Config_Vendas_Regime_Especial = False Then
                         If ECF_OK = False Then
                             GoTo ImprimindoNFD
                         End If
 EncerrandoCupom:
-                        If UsarECF.EncerraCupom(UsarCLS.Config_Perifericos_Modelo_ECF, "", TextoCupom, FormataPreco(ValorASubtrair), Negativo, OriginalDinheiro, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, txtCortesia.Text, UsarCLS.ConfigLoja, CPFClienteECF, UsarCLS.ConfigEstado, UsarCLS.Config_Perifericos_Serie_ECF, "999", UsarCLS.Config_Perifericos_Checar_Venda_Bruta, UsarCLS.Config_Perifericos_Imprimir_Conferencia_Produtos, UsarCLS.Config_Vendas_Regime_Especial, UsarCLS.ConfigServicoECF, NomeClienteECF, EnderecoClienteECF, UsarCLS.ComPAF, UsarCLS.CaixaNumero, UsarCLS.ConexaoDados, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.Config_Perifericos_Numero_ECF, UsarCLS.ConexaoDadosLocal, 0, 0, 0, False) = True Then
+                        If UsarECF.EncerraCupom(ComCLS.Config_Perifericos_Modelo_ECF, "", TextoCupom, FormataPreco(ValorASubtrair), Negativo, OriginalDinheiro, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, txtCortesia.Text, ComCLS.ConfigLoja, ClienteEcfNfe.CPF, ComCLS.ConfigEstado, ComCLS.Config_Perifericos_Serie_ECF, "999", ComCLS.Config_Perifericos_Checar_Venda_Bruta, ComCLS.Config_Perifericos_Imprimir_Conferencia_Produtos, ComCLS.Config_Vendas_Regime_Especial, ComCLS.ConfigServicoECF, ClienteEcfNfe.Nome, ClienteEcfNfe.Endereco, ComCLS.comTempECF, ComCLS.CaixaNumero, ComCLS.ConexaoDados, ComCLS.Config_Data_Movimento_ECF, ComCLS.Config_Perifericos_Numero_ECF, ComCLS.ConexaoDadosLocal, 0, 0, 0, False) = True Then
                             erroencerra = False
                             GoTo EsperandoCOO
                         End If
 ' The operator can retry the close indefinitely. Declining aborts with erroencerra set, and a TEF
 ' transaction that is still pending is undone first so the card is not charged.
 ErroEncerraCupom:
-                        If MsgBox("Problemas com o ECF, deseja tentar encerrar o cupom novamente ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, UsarCLS.paf_nome) = MsgBoxResult.Yes Then
+                        If MsgBox("Problemas com o ECF, deseja tentar encerrar o cupom novamente ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, ComCLS.paf_nome) = MsgBoxResult.Yes Then
                             GoTo EncerrandoCupom
                         End If
                         If ImprimirTEF = False Then
@@ -567,7 +571,7 @@ ErroEncerraCupom:
                             Exit Function
                         End If
                         ImprimirTEF = False
-                        UsarTEF.Nao_Confirma_TEF(TipoTEF, CartaoArray(1).Credito, NSU)
+                        UsarTEF.Nao_Confirma_TEF(TipoTEF, CartoesCredito(0).Credito, NSU)
                         FrmDesbloqueia()
                         If UsarTEF.Resposta_Negativa_TEF <> "" Then
                             FrmEvento()
@@ -575,12 +579,12 @@ ErroEncerraCupom:
                             focoAplicativo("SelleRioNet")
                             MsgBox(UsarTEF.Resposta_Negativa_TEF, MsgBoxStyle.Information, "TEF")
                         End If
-                        PwAprovacaoTEF.Visible = False
+                        lblAprovacaoTEF.Visible = False
                         erroencerra = True
                         Exit Function
                     End If
 
-                    If UsarECF.EmiteCupomECF(UsarCLS.Config_Perifericos_Modelo_ECF, UsarCLS.ConfigLoja, CPFClienteECF, "Mesa", arzNumero, TextoCupom, FormataPreco(ValorASubtrair), Negativo, OriginalDinheiro, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, txtCortesia.Text, UsarCLS.ConfigEstado, UsarCLS.Config_Perifericos_Serie_ECF, "999", UsarCLS.Config_Perifericos_Checar_Venda_Bruta, UsarCLS.Config_Perifericos_Imprimir_Conferencia_Produtos, UsarCLS.Config_Vendas_Regime_Especial, UsarCLS.ConfigServicoECF, UsarCLS.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior, UsarCLS.TerminalNumero, NomeClienteECF, EnderecoClienteECF, False, "", UsarCLS.ComPAF, UsarCLS.CaixaNumero, UsarCLS.ConexaoDados, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.Config_Perifericos_Numero_ECF, UsarCLS.ConexaoDadosLocal, arzCOOUsado, arzCCFUsado) = True Then
+                    If UsarECF.EmiteCupomECF(ComCLS.FrmVenda, ComCLS.Config_Perifericos_Modelo_ECF, ComCLS.ConfigLoja, ClienteEcfNfe.CPF, "Mesa", arzNumero, TextoCupom, FormataPreco(ValorASubtrair), Negativo, OriginalDinheiro, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, txtCortesia.Text, ComCLS.ConfigEstado, ComCLS.Config_Perifericos_Serie_ECF, "999", ComCLS.Config_Perifericos_Checar_Venda_Bruta, ComCLS.Config_Perifericos_Imprimir_Conferencia_Produtos, ComCLS.Config_Vendas_Regime_Especial, ComCLS.ConfigServicoECF, ComCLS.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior, ComCLS.TerminalNumero, ClienteEcfNfe.Nome, ClienteEcfNfe.Endereco, "", False, "", ComCLS.comTempECF, ComCLS.CaixaNumero, ComCLS.ConexaoDados, ComCLS.Config_Data_Movimento_ECF, ComCLS.Config_Perifericos_Numero_ECF, ComCLS.ConexaoDadosLocal, arzCOOUsado, arzCCFUsado) = True Then
                         ECF_OK = True
                         erroencerra = False
                         GoTo EsperandoCOO
@@ -590,11 +594,11 @@ ErroEncerraCupom:
 ' either falls back to BNF emergency mode or aborts.
 ErroEmiteCupom:
                     If ImprimirTEF = True Then
-                        If MsgBox("Problemas com o ECF, deseja tentar imprimir o cupom novamente ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, UsarCLS.paf_nome) = MsgBoxResult.Yes Then
+                        If MsgBox("Problemas com o ECF, deseja tentar imprimir o cupom novamente ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, ComCLS.paf_nome) = MsgBoxResult.Yes Then
                             GoTo ChecandoCOO
                         End If
                         ImprimirTEF = False
-                        UsarTEF.Nao_Confirma_TEF(TipoTEF, CartaoArray(1).Credito, NSU)
+                        UsarTEF.Nao_Confirma_TEF(TipoTEF, CartoesCredito(0).Credito, NSU)
 
                         FrmDesbloqueia()
                         If UsarTEF.Resposta_Negativa_TEF <> "" Then
@@ -603,7 +607,7 @@ ErroEmiteCupom:
                             focoAplicativo("SelleRioNet")
                             MsgBox(UsarTEF.Resposta_Negativa_TEF, MsgBoxStyle.Information, "TEF")
                         End If
-                        PwAprovacaoTEF.Visible = False
+                        lblAprovacaoTEF.Visible = False
                     End If
 
                     ' ECF_OK is cleared before the gross-sale check, so that error still aborts
@@ -647,14 +651,14 @@ ErroEmiteCupom:
 EsperandoCOO:
                     If C_dblCampo(arzCOOUsado) = 0 Then
                         Do
-                            If UsarECF.ChecaCOOECF(UsarCLS.Config_Perifericos_Modelo_ECF, True, False) = True Then
+                            If UsarECF.ChecaCOOECF(ComCLS.Config_Perifericos_Modelo_ECF, True, False) = True Then
                                 arzCOOUsado = UsarECF.RetornoTexto
                                 Exit Do
-                            ElseIf MsgBox("Problemas com o ECF, deseja tentar novamente ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, UsarCLS.paf_nome) <> MsgBoxResult.Yes Then
+                            ElseIf MsgBox("Problemas com o ECF, deseja tentar novamente ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, ComCLS.paf_nome) <> MsgBoxResult.Yes Then
                                 arzCOOUsado = ""
                                 If ImprimirTEF = True Then
                                     ImprimirTEF = False
-                                    UsarTEF.Nao_Confirma_TEF(TipoTEF, CartaoArray(1).Credito, NSU)
+                                    UsarTEF.Nao_Confirma_TEF(TipoTEF, CartoesCredito(0).Credito, NSU)
 
                                     FrmDesbloqueia()
                                     If UsarTEF.Resposta_Negativa_TEF <> "" Then
@@ -663,7 +667,7 @@ EsperandoCOO:
                                         focoAplicativo("SelleRioNet")
                                         MsgBox(UsarTEF.Resposta_Negativa_TEF, MsgBoxStyle.Information, "TEF")
                                     End If
-                                    PwAprovacaoTEF.Visible = False
+                                    lblAprovacaoTEF.Visible = False
                                 End If
                                 Exit Function
                             End If
@@ -677,13 +681,13 @@ EsperandoCOO:
                         Dim CartaoTICKET As String
                         Dim ValorCartao As String
 
-                        If UsarCLS.Config_Perifericos_TEF_Dedicado = False Then
+                        If ComCLS.Config_Perifericos_TEF_Dedicado = False Then
                             Doc_TEF = UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\INTPOS." & Util.Numero.fixo(UsarTEF.Terminal_TEF, 3, False)
                         Else
-                            If UsarCLS.C_dblCampo(NSU) = 0 Then
+                            If C_dblCampo(NSU) = 0 Then
                                 GoTo SaltaFuncaoTEF
                             End If
-                            Doc_TEF = UsarTEF.Config_Caminho_TEF & NSU & "." & UsarCLS.Formata_Numero_Fixo(UsarCLS.CaixaNumero, 3, 0)
+                            Doc_TEF = UsarTEF.Config_Caminho_TEF & NSU & "." & Converters.Formata_Numero_Fixo(ComCLS.CaixaNumero, 3, 0)
                         End If
 
                         ' The TEF receipt shows the card amount when there is one. Otherwise it
@@ -697,9 +701,9 @@ EsperandoCOO:
                             ValorCartao = txtCheque.Text
                         End If
 
-                        If UsarECF.ImprimeTEFECF(UsarCLS.Config_Perifericos_Modelo_ECF, Doc_TEF, UsarTEF.Config_Vias_TEF, ValorCartao, CartaoTICKET, UsarCLS.CaixaNumero, UsarCLS.ComPAF, UsarCLS.ConexaoDadosLocal, UsarCLS.Config_Perifericos_Serie_ECF, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.ConfigLoja, UsarCLS.Config_Perifericos_Numero_ECF) = True Then
+                        If UsarECF.ImprimeTEFECF(ComCLS.Config_Perifericos_Modelo_ECF, Doc_TEF, UsarTEF.Config_Vias_TEF, ValorCartao, CartaoTICKET, ComCLS.CaixaNumero, ComCLS.comTempECF, ComCLS.ConexaoDadosLocal, ComCLS.Config_Perifericos_Serie_ECF, ComCLS.Config_Data_Movimento_ECF, ComCLS.ConfigLoja, ComCLS.Config_Perifericos_Numero_ECF, True, arzCOOUsado, ValorCartao) = True Then
                             Sleep(500)
-                            If UsarTEF.Confirma_TEF(False, TipoTEF, CartaoArray(1).Credito, NSU) = False Then
+                            If UsarTEF.Confirma_TEF(False, TipoTEF, CartoesCredito(0).Credito, NSU) = False Then
                                 ' These two replies end the whole application with End after the
                                 ' message is shown.
                                 If UsarTEF.Resposta_Negativa_TEF = "ENCERRA APLICATIVO" Then
@@ -715,7 +719,7 @@ EsperandoCOO:
 
                             End If
 
-                            If UsarCLS.Config_Perifericos_TEF_Dedicado = False Then
+                            If ComCLS.Config_Perifericos_TEF_Dedicado = False Then
                                 FrmEvento()
                                 Me.Focus()
                                 focoAplicativo("SelleRioNet")
@@ -723,7 +727,7 @@ EsperandoCOO:
 
                         Else
 
-                            If UsarTEF.Nao_Confirma_TEF(TipoTEF, CartaoArray(1).Credito, NSU) = False Then
+                            If UsarTEF.Nao_Confirma_TEF(TipoTEF, CartoesCredito(0).Credito, NSU) = False Then
 
                                 If UsarTEF.Resposta_Negativa_TEF = "ENCERRA APLICATIVO" Then
                                     MsgBox("O aplicativo será encerrado, ative o gerenciador padrão e tente novamente !", MsgBoxStyle.Information, "TEF")
@@ -745,7 +749,7 @@ EsperandoCOO:
                             End If
                             FinallyPagamento = False
                             EstouNoF2 = False
-                            PwAprovacaoTEF.Visible = False
+                            lblAprovacaoTEF.Visible = False
 
                             FrmEvento()
                             ImprimirTEF = False
@@ -767,24 +771,24 @@ SaltaFuncaoTEF:
                         End If
                     End If
                     If ComFDLE.clOkFidelidade = True And ComFDLE.clPwdFidelidade <> "" Then
-                        If UsarCLS.FidelidadePrintPWD(UsarCLS.ConexaoDados, "CAIXA", UsarCLS.arqConfig, UsarCLS.TerminalNumero, UsarCLS.Config_Perifericos_Modelo_ECF, clFldCodigo, ComFDLE.clPwdFidelidade, ComFDLE.clExpFidelidade) = False Then
-                            MsgBox("Erro ao gerar o comprovante de ativacao do cartão fideliade !", MsgBoxStyle.Critical, UsarCLS.paf_nome)
+                        If ComCLS.FidelidadePrintPWD(ComCLS.ConexaoDados, "CAIXA", ComCLS.arqConfig, ComCLS.TerminalNumero, ComCLS.Config_Perifericos_Modelo_ECF, clFldCodigo, ComFDLE.clPwdFidelidade, ComFDLE.clExpFidelidade) = False Then
+                            MsgBox("Erro ao gerar o comprovante de ativacao do cartão fideliade !", MsgBoxStyle.Critical, ComCLS.paf_nome)
                             Exit Function
                         End If
-                        If UsarCLS.TextoFidelidadeECF <> "" AndAlso UsarECF.ImprimeRelatorioGerencialECF(UsarCLS.Config_Perifericos_Modelo_ECF, UsarCLS.TextoFidelidadeECF, "GERAL", UsarCLS.ConfigEstado, UsarCLS.ComPAF, UsarCLS.Config_Perifericos_Serie_ECF, UsarCLS.ConexaoDadosLocal, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.CaixaNumero, UsarCLS.ConfigLoja, UsarCLS.Config_Perifericos_Numero_ECF, True) = False Then
-                            MsgBox("Erro ao imprimir o comprovante de ativação do cartão fideliade !", MsgBoxStyle.Critical, UsarCLS.paf_nome)
+                        If ComCLS.TextoFidelidadeECF <> "" AndAlso UsarECF.ImprimeRelatorioGerencialECF(ComCLS.Config_Perifericos_Modelo_ECF, ComCLS.TextoFidelidadeECF, "GERAL", ComCLS.ConfigEstado, ComCLS.comTempECF, ComCLS.Config_Perifericos_Serie_ECF, ComCLS.ConexaoDadosLocal, ComCLS.Config_Data_Movimento_ECF, ComCLS.CaixaNumero, ComCLS.ConfigLoja, ComCLS.Config_Perifericos_Numero_ECF, True, ComCLS.Verifica_GECF_Remoto) = False Then
+                            MsgBox("Erro ao imprimir o comprovante de ativação do cartão fideliade !", MsgBoxStyle.Critical, ComCLS.paf_nome)
                             Exit Function
                         End If
                     End If
 
                     ' A change voucher applies only when the change was not kept as a tip, is
                     ' non-zero and the sale is not a delivery.
-                    If TrocoEmRepique = False And C_dblCampo(ValorCV) <> 0 And UsarCLS.FrmVenda <> "Entrega" Then
+                    If TrocoEmRepique = False And C_dblCampo(ValorCV) <> 0 And ComCLS.FrmVenda <> "Entrega" Then
                         ' At or above the configured minimum a voucher is printed. Below it the
                         ' change is paid in cash when the drawer has enough. Example: with a
                         ' minimum of 5.00, change of 3.00 is paid from the drawer and change of
                         ' 8.00 gets a voucher.
-                        If C_dblCampo(UsarCLS.Config_Conta_Valor_Minimo_Contra_Vale) <= C_dblCampo(ValorCV) Then
+                        If C_dblCampo(ComCLS.Config_Conta_Valor_Minimo_Contra_Vale) <= C_dblCampo(ValorCV) Then
 ImprimeContraValeECF:
                             Dim TipoCaixaTicket As String
                             Dim ValorCaixaTicket As String
@@ -798,24 +802,24 @@ ImprimeContraValeECF:
 
                             ' Every model except "G-ECF" gets a three-second pause before the
                             ' voucher is printed.
-                            If UsarCLS.Config_Perifericos_Modelo_ECF <> "G-ECF" Then Sleep(3000)
-                            If UsarECF.ContraValeImprimeECF(UsarCLS.Config_Perifericos_Modelo_ECF, TipoCaixaTicket, ValorCV, ValorCaixaTicket, UsarCLS.ComPAF, UsarCLS.ConexaoDadosLocal, UsarCLS.Config_Perifericos_Serie_ECF, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.CaixaNumero, UsarCLS.ConfigLoja, UsarCLS.Config_Perifericos_Numero_ECF, UsarCLS.ConfigEstado) = True Then
+                            If ComCLS.Config_Perifericos_Modelo_ECF <> "G-ECF" Then Sleep(3000)
+                            If UsarECF.ContraValeImprimeECF(ComCLS.Config_Perifericos_Modelo_ECF, TipoCaixaTicket, ValorCV, ValorCaixaTicket, ComCLS.comTempECF, ComCLS.ConexaoDadosLocal, ComCLS.Config_Perifericos_Serie_ECF, ComCLS.Config_Data_Movimento_ECF, ComCLS.CaixaNumero, ComCLS.ConfigLoja, ComCLS.Config_Perifericos_Numero_ECF, ComCLS.ConfigEstado, True) = True Then
                                 PontuouPorValor = True
                                 ImprimeuCupom = True
                             Else
                                 ' On the ECF path a failed voucher print only warns and the
                                 ' payment goes on. The non-ECF path at 846 aborts instead.
-                                MsgBox("Erro ao imprimir o contra vale no ECF !", MsgBoxStyle.Critical, UsarCLS.paf_nome)
+                                MsgBox("Erro ao imprimir o contra vale no ECF !", MsgBoxStyle.Critical, ComCLS.paf_nome)
                             End If
 
                         Else
-                            If UsarCLS.CaixaTemSaldo(UsarCLS.ConexaoDadosLocal, ValorCV) = False Then
-                                MsgBox("O valor de R$ " & FormataPreco(ValorCV) & " não está disponível no caixa para troco em dinheiro, o conta-vale será emitido !", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
+                            If ComCLS.CaixaTemSaldo(ComCLS.ConexaoDadosLocal, ValorCV) = False Then
+                                MsgBox("O valor de R$ " & FormataPreco(ValorCV) & " não está disponível no caixa para troco em dinheiro, o conta-vale será emitido !", MsgBoxStyle.Exclamation, ComCLS.paf_nome)
                                 ' The drawer cannot cover the change, so the voucher is printed
                                 ' even though the amount is below the minimum.
                                 GoTo ImprimeContraValeECF
                             Else
-                                If CaixaRealizaSangria(UsarCLS.ConexaoDadosLocal, UsarCLS.ConexaoDados, ValorCV, UsarCLS.FrmVenda, True, "DINHEIRO", True) = False Then
+                                If CaixaRealizaSangria(ComCLS.ConexaoDadosLocal, ComCLS.ConexaoDados, ValorCV, ComCLS.FrmVenda, True, "DINHEIRO", True) = False Then
                                     FinallyPagamento = False
                                     Exit Function
                                 Else
@@ -829,8 +833,8 @@ ImprimeContraValeECF:
                     End If
 
 
-                    If UsarCLS.TextoBoquetaBalcaoFiscal <> "" Then
-                        If UsarECF.ImprimeRelatorioGerencialECF(UsarCLS.Config_Perifericos_Modelo_ECF, UsarCLS.TextoBoquetaBalcaoFiscal, "GERAL", UsarCLS.ConfigEstado, UsarCLS.ComPAF, UsarCLS.Config_Perifericos_Serie_ECF, UsarCLS.ConexaoDadosLocal, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.CaixaNumero, UsarCLS.ConfigLoja, UsarCLS.Config_Perifericos_Numero_ECF, True) = False Then
+                    If ComCLS.TextoBoquetaBalcaoFiscal <> "" Then
+                        If UsarECF.ImprimeRelatorioGerencialECF(ComCLS.Config_Perifericos_Modelo_ECF, ComCLS.TextoBoquetaBalcaoFiscal, "GERAL", ComCLS.ConfigEstado, ComCLS.comTempECF, ComCLS.Config_Perifericos_Serie_ECF, ComCLS.ConexaoDadosLocal, ComCLS.Config_Data_Movimento_ECF, ComCLS.CaixaNumero, ComCLS.ConfigLoja, ComCLS.Config_Perifericos_Numero_ECF, True, ComCLS.Verifica_GECF_Remoto) = False Then
                             MsgBox("Erro ao imprimir boqueta no ECF !", MsgBoxStyle.Critical, "ECF")
                             Exit Function
                         End If
@@ -838,8 +842,8 @@ ImprimeContraValeECF:
 
                     ' For "G-ECF" the coupon data is written to the database here. A failure
                     ' offers emergency mode only when BNF is available.
-                    If UsarCLS.Config_Perifericos_Modelo_ECF = "G-ECF" Then
-                        If UsarCLS.GravaBancoGECF(UsarCLS.ConexaoDados, False, "0001", Now(), UsarCLS.ConsultaNomePC(), UsarCLS.CupomPgto, UsarCLS.ConexaoDadosLocal, False, EncerrouECFOK, PontuouPorValor, OriginalDinheiro, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, txtCortesia.Text, FormataPreco(ValorASubtrair), Negativo, arzNumero, "", CPFClienteECF, NomeClienteECF, EnderecoClienteECF, "Mesa", TextoCupom, ValorCV, False, "C:\Ms\SelleRioNet\TEF\Req\Arquivo." & C_dblCampo(UsarCLS.CaixaNumero).ToString("000"), TipoTEF, ImprimeuCupom, 0, 0, False, "") = False Then
+                    If ComCLS.Config_Perifericos_Modelo_ECF = "G-ECF" Then
+                        If ComCLS.GravaBancoGECF(ComCLS.ConexaoDados, False, "0001", Now(), ComCLS.ConsultaNomePC(), ComCLS.CupomPgto, ComCLS.ConexaoDadosLocal, False, EncerrouECFOK, PontuouPorValor, OriginalDinheiro, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, txtCortesia.Text, FormataPreco(ValorASubtrair), Negativo, arzNumero, "", ClienteEcfNfe.CPF, ClienteEcfNfe.Nome, ClienteEcfNfe.Endereco, "Mesa", TextoCupom, ValorCV, False, "C:\Ms\SelleRioNet\TEF\Req\Arquivo." & C_dblCampo(ComCLS.CaixaNumero).ToString("000"), TipoTEF, ImprimeuCupom, 0, 0, False, "") = False Then
 
                             If TemBNF() = True Then
                                 ECF_OK = False
@@ -868,7 +872,7 @@ ImprimeContraValeECF:
                     PassouECF = True
                     GoTo Finallycompachados
                 Else
-                    If UsarCLS.Config_Geral_Galetos = False Then
+                    If ComCLS.Config_Geral_Galetos = False Then
                         ChecagemMesa = txtDesconto.Text
                         Servico = 1
                     ElseIf Varios_ECF = False Then
@@ -877,16 +881,16 @@ ImprimeContraValeECF:
                     Else
                         ' Servico holds the number of split parts. It is 1 when Galetos is off,
                         ' when the bill is not split, or when no rows exist.
-                        If UsarCLS.CampoOptional(Util.Banco.redeServer, "SELECT COUNT([Mesa]) as [Quantidade] FROM [Divide Cupom] WHERE [Mesa] = " & Util.Numero.banco(arzNumero, False), False, True, "Quantidade") = False Then
+                        If ComCLS.CampoOptional(Util.Banco.redeServer, "SELECT COUNT([Mesa]) as [Quantidade] FROM [Divide Cupom] WHERE [Mesa] = " & Util.Numero.banco(arzNumero, False), False, True, "Quantidade") = False Then
                             FinallyPagamento = False
                             Exit Function
                         End If
-                        If Util.Numero.c_double(UsarCLS.Retorno1) = 0 Then
+                        If Util.Numero.c_double(ComCLS.Retorno1) = 0 Then
                             ChecagemMesa = txtDesconto.Text
                             Servico = 1
                         Else
                             ChecagemMesa = txtDesconto.Text
-                            Servico = UsarCLS.Retorno1
+                            Servico = ComCLS.Retorno1
                         End If
                     End If
                 End If
@@ -906,7 +910,7 @@ ImprimeContraValeECF:
 
                 ' The NFD needs consumer data, so the client screen is shown when no name was
                 ' entered. Cancelling it aborts.
-                If NomeClienteECF = "" Then
+                If ClienteEcfNfe.Nome = "" Then
                     If TelaProcuraClienteECFNFD() = False Then
                         FinallyPagamento = False
                         Exit Function
@@ -916,15 +920,15 @@ ImprimeContraValeECF:
                 ' A new NFD number is generated only when NFe is disabled in the config. The
                 ' number returned by EmiteImpressoNFD2 then replaces it.
                 If Util.ConfigFile.Ler("NFe", "Habilitado", "0", Util.ConfigFile.file) = "0" Then
-                    If UsarCLS.GeraNumeroNFD(Util.Banco.redeServer, False) = False Then
+                    If ComCLS.GeraNumeroNFD(Util.Banco.redeServer, False) = False Then
                         FinallyPagamento = False
                         Exit Function
                     Else
-                        NumeroNFD = UsarCLS.Retorno1
+                        NumeroNFD = ComCLS.Retorno1
                     End If
                 End If
-                If UsarCLS.EmiteImpressoNFD2(CLng(NumeroNFD), ModuloClienteCodigo, ModuloClienteLoja, ChecagemMesa, arzNumero, UsarCLS.ConexaoDados, "NFD", UsarCLS.arqConfig, UsarCLS.TerminalNumero, QueryProdutoNFD(arzNumero, True, False), txtServico.Text, UsarCLS.ConfigLoja, False, False, C_dblCampo(txtTotal.Text) + C_dblCampo(txtDesconto.Text), NomeClienteECF, CPFClienteECF, EnderecoClienteECF, BairroClienteECF, CEPClienteECF, CidadeClienteECF, TelefoneClienteECF, EstadoClienteECF, InscricaoClienteECF, Servico, txtCortesia.Text, UsarCLS.FrmVenda, UsarCLS.ConexaoDadosLocal, UsarCLS.CaixaNumero, UsarCLS.ComPAF, txtDinheiro.Text, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, "N", False, EscolheuTipoCPF, NumeroClienteECF, ComplementoClienteECF, DDDClienteECF) Then
-                    NumeroNFD = UsarCLS.Retorno1
+                If ComCLS.EmiteImpressoNFD2(CLng(NumeroNFD), ModuloClienteCodigo, ModuloClienteLoja, ChecagemMesa, arzNumero, ComCLS.ConexaoDados, "NFD", ComCLS.arqConfig, ComCLS.TerminalNumero, QueryProdutoNFD(arzNumero, True, False), txtServico.Text, ComCLS.ConfigLoja, False, False, C_dblCampo(txtTotal.Text) + C_dblCampo(txtDesconto.Text), ClienteEcfNfe.Nome, ClienteEcfNfe.CPF, ClienteEcfNfe.Endereco, ClienteEcfNfe.Bairro, ClienteEcfNfe.CEP, ClienteEcfNfe.Cidade, ClienteEcfNfe.Telefone, ClienteEcfNfe.Estado, ClienteEcfNfe.Inscricao, Servico, txtCortesia.Text, ComCLS.FrmVenda, ComCLS.ConexaoDadosLocal, ComCLS.CaixaNumero, ComCLS.comTempECF, txtDinheiro.Text, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, "N", False, ClienteEcfNfe.TipoPessoa, ClienteEcfNfe.Numero, ClienteEcfNfe.Complemento, ClienteEcfNfe.DDD) Then
+                    NumeroNFD = ComCLS.Retorno1
                 Else
                     FinallyPagamento = False
                     Exit Function
@@ -933,26 +937,26 @@ ImprimeContraValeECF:
 ' recorded without a coupon number.
 ImprimindoNFD:
 
-                If UsarCLS.NumeroBNF <> "" Then
+                If ComCLS.NumeroBNF <> "" Then
                     arzCOOUsado = ""
-                    If UsarCLS.ComPAF Then
-                        If UsarCLS.EmiteImpressoBNF(arzNumero, UsarCLS.ConfigLoja, UsarCLS.ConexaoDados, UsarCLS.ConexaoDadosLocal, UsarCLS.NumeroBNF, txtServico.Text, UsarCLS.CaixaNumero, NomeClienteECF, CPFClienteECF, FormataPreco(C_dblCampo(txtSubtotal.Text) + C_dblCampo(txtServico.Text)), txtDesconto.Text, txtTotal.Text, txtDinheiro.Text, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, txtCortesia.Text, 999, "N") = False Then
+                    If ComCLS.comTempECF Then
+                        If ComCLS.EmiteImpressoBNF(arzNumero, ComCLS.ConfigLoja, ComCLS.ConexaoDados, ComCLS.ConexaoDadosLocal, ComCLS.NumeroBNF, txtServico.Text, ComCLS.CaixaNumero, ClienteEcfNfe.Nome, ClienteEcfNfe.CPF, FormataPreco(C_dblCampo(txtSubtotal.Text) + C_dblCampo(txtServico.Text)), txtDesconto.Text, txtTotal.Text, txtDinheiro.Text, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, txtCortesia.Text, 999, "N") = False Then
                             FinallyPagamento = False
                             Exit Function
                         End If
                     End If
                 End If
 
-                If UsarCLS.TextoBoquetaBalcaoFiscal <> "" Then
+                If ComCLS.TextoBoquetaBalcaoFiscal <> "" Then
                     Dim NOMEDAPASTA As String
                     Dim linha As String
                     Dim NOMEARQ As String
                     Dim Caminho As String
 
-                    Caminho = UsarCLS.MontaDestinoArquivoImpressao(UsarCLS.arqConfig, "CAIXA", UsarCLS.TerminalNumero)
+                    Caminho = ComCLS.MontaDestinoArquivoImpressao(ComCLS.arqConfig, "CAIXA", ComCLS.TerminalNumero)
 
-                    NOMEDAPASTA = UsarCLS.ConsultaNomePC()
-                    linha = UsarCLS.ControleImpressaoRetornaNumero(NOMEDAPASTA)
+                    NOMEDAPASTA = ComCLS.ConsultaNomePC()
+                    linha = ComCLS.ControleImpressaoRetornaNumero(NOMEDAPASTA)
                     ' The comparison ignores case and surrounding spaces. When the print
                     ' destination is this PC, the local spool folder is used. Otherwise a UNC path
                     ' to the destination is built.
@@ -961,17 +965,17 @@ ImprimindoNFD:
                     Else
                         NOMEARQ = "\\" & Caminho & "\Spool\" & NOMEDAPASTA & linha & ".txt"
                     End If
-                    If UsarCLS.WriteFileIO(NOMEARQ, UsarCLS.TextoBoquetaBalcaoFiscal, True) = False Then
+                    If ComCLS.WriteFileIO(NOMEARQ, ComCLS.TextoBoquetaBalcaoFiscal, True) = False Then
                         FinallyPagamento = False
                         Exit Function
                     End If
                 End If
 
                 ' Same change-voucher rule as the ECF path, except that a failed print aborts.
-                If TrocoEmRepique = False And C_dblCampo(ValorCV) <> 0 And UsarCLS.FrmVenda <> "Entrega" Then
-                    If C_dblCampo(UsarCLS.Config_Conta_Valor_Minimo_Contra_Vale) <= C_dblCampo(ValorCV) Then
+                If TrocoEmRepique = False And C_dblCampo(ValorCV) <> 0 And ComCLS.FrmVenda <> "Entrega" Then
+                    If C_dblCampo(ComCLS.Config_Conta_Valor_Minimo_Contra_Vale) <= C_dblCampo(ValorCV) Then
 ImprimeContraVale:
-                        If UsarCLS.ContraValeImprime(UsarCLS.ConexaoDados, "CAIXA", UsarCLS.arqConfig, UsarCLS.ConfigUsuarioNome, UsarCLS.CupomPgto, ValorCV) = True Then
+                        If ComCLS.ContraValeImprime(ComCLS.ConexaoDados, "CAIXA", ComCLS.arqConfig, ComCLS.ConfigUsuarioNome, ComCLS.CupomPgto, ValorCV, ComCLS.Config_Perifericos_Modelo_ECF) = True Then
                             PontuouPorValor = True
                             ImprimeuCupom = True
                         Else
@@ -979,11 +983,11 @@ ImprimeContraVale:
                             Exit Function
                         End If
                     Else
-                        If UsarCLS.CaixaTemSaldo(UsarCLS.ConexaoDadosLocal, ValorCV) = False Then
-                            MsgBox("O valor de R$ " & FormataPreco(ValorCV) & " não está disponível no caixa para troco em dinheiro, o conta-vale será emitido !", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
+                        If ComCLS.CaixaTemSaldo(ComCLS.ConexaoDadosLocal, ValorCV) = False Then
+                            MsgBox("O valor de R$ " & FormataPreco(ValorCV) & " não está disponível no caixa para troco em dinheiro, o conta-vale será emitido !", MsgBoxStyle.Exclamation, ComCLS.paf_nome)
                             GoTo ImprimeContraVale
                         Else
-                            If CaixaRealizaSangria(UsarCLS.ConexaoDadosLocal, UsarCLS.ConexaoDados, ValorCV, UsarCLS.FrmVenda, True, "DINHEIRO", True) = False Then
+                            If CaixaRealizaSangria(ComCLS.ConexaoDadosLocal, ComCLS.ConexaoDados, ValorCV, ComCLS.FrmVenda, True, "DINHEIRO", True) = False Then
                                 FinallyPagamento = False
                                 Exit Function
                             Else
@@ -997,13 +1001,13 @@ ImprimeContraVale:
 ' The ECF, delivery and non-ECF paths all join here.
 Finallycompachados:
 
-                If CPFClienteECF <> "" Then
+                If ClienteEcfNfe.CPF <> "" Then
                     ' The document is stored against the split table and then cleared, so the next
                     ' part starts without it. It is read back at 1008 for the final record.
-                    If UsarCLS.CPFCNPJDivideInsert(UsarCLS.ConexaoDados, arzNumero, CPFClienteECF, False) = True Then
-                        CPFClienteECF = ""
+                    If ComCLS.CPFCNPJDivideInsert(ComCLS.ConexaoDados, arzNumero, ClienteEcfNfe.CPF, False) = True Then
+                        ClienteEcfNfe.CPF = ""
                     Else
-                        MsgBox("Erro ao inserir CPF ou CNPJ do cliente !", 16, UsarCLS.paf_nome)
+                        MsgBox("Erro ao inserir CPF ou CNPJ do cliente !", 16, ComCLS.paf_nome)
                         Exit Function
                     End If
                 End If
@@ -1011,7 +1015,7 @@ Finallycompachados:
                 ' update, so a second row still means another open part. That part is loaded and
                 ' the function exits with False, leaving the form open for the next call.
                 If Varios_ECF = True Then
-                    If UpdateEncerradoDivideECF(UsarCLS.ConexaoDados, arzNumero, dtsDesdobraMesa.Tables(0).Rows(0).Item("Contador"), True) = False Then
+                    If UpdateEncerradoDivideECF(ComCLS.ConexaoDados, arzNumero, dtsDesdobraMesa.Tables(0).Rows(0).Item("Contador"), True, arzCOOUsado) = False Then
                         MsgBox("Erro ao encerrar pagamento !", MsgBoxStyle.Critical, "ECF")
                         Exit Function
                     End If
@@ -1039,11 +1043,11 @@ Finallycompachados:
                         End Select
 
                         'PARA CALCULO DO DESCONTO
-                        If UsarCLS.ProcuraCampoBD("Valor", "Desconto", UsarCLS.ConexaoDados, "SELECT SUM(Valor) 'Valor', [Desconto] FROM [Divide Cupom] WHERE [Contador] NOT IN (" & dtsDesdobraMesa.Tables(0).Rows(1).Item("Contador") & ") AND [Mesa] = " & UsarCLS.C_numCampo(arzNumero, False) & " GROUP BY [Desconto]", False) = False Then
-                            MsgBox("Erro ao calcular desconto !", MsgBoxStyle.Critical, UsarCLS.paf_nome)
+                        If ComCLS.ProcuraCampoBD("Valor", "Desconto", ComCLS.ConexaoDados, "SELECT SUM(Valor) 'Valor', [Desconto] FROM [Divide Cupom] WHERE [Contador] NOT IN (" & dtsDesdobraMesa.Tables(0).Rows(1).Item("Contador") & ") AND [Mesa] = " & ComCLS.C_numCampo(arzNumero, False) & " GROUP BY [Desconto]", False) = False Then
+                            MsgBox("Erro ao calcular desconto !", MsgBoxStyle.Critical, ComCLS.paf_nome)
                             Exit Function
                         End If
-                        txtDesconto.Text = FormataPreco(C_dblCampo(UsarCLS.Retorno1) + C_dblCampo(UsarCLS.Retorno2))
+                        txtDesconto.Text = FormataPreco(C_dblCampo(ComCLS.Retorno1) + C_dblCampo(ComCLS.Retorno2))
                         txtTotal.Text = FormataPreco(C_dblCampo(txtSubtotal.Text) + C_dblCampo(txtServico.Text) - C_dblCampo(txtDesconto.Text))
                         FrmTroco()
                         ' Setting CarregouValor makes the next call take the "already loaded"
@@ -1054,7 +1058,7 @@ Finallycompachados:
                         ' been paid.
                         passouF3 = False
                         FrmBalcao = False
-                        PwAprovacaoTEF.Visible = False
+                        lblAprovacaoTEF.Visible = False
                         Call Application.DoEvents()
                         Exit Function
 
@@ -1063,7 +1067,7 @@ Finallycompachados:
                         ' table, open or closed, so the sale is recorded once for the whole bill.
                         ' The discount is taken from the first row.
                         dtsDesdobraMesa.Dispose()
-                        dtsDesdobraMesa = UsarCLS.RetornaDataSet(UsarCLS.ConexaoDados, "SELECT * FROM [Divide Cupom] WHERE [Mesa] = " & UsarCLS.C_numCampo(arzNumero, False) & " ORDER BY [Contador]", False)
+                        dtsDesdobraMesa = ComCLS.RetornaDataSet(ComCLS.ConexaoDados, "SELECT * FROM [Divide Cupom] WHERE [Mesa] = " & ComCLS.C_numCampo(arzNumero, False) & " ORDER BY [Contador]", False)
                         FrmClear()
 
                         Dim CounterView As Integer
@@ -1086,9 +1090,9 @@ Finallycompachados:
 FinallyDeuCertoIra:
 
                 If C_dblCampo(txtAssinada.Text) <> 0 Then
-                    If UsarCLS.Config_Conta_Imprimir_Via_Cliente_Pendura = True Then
-                        If UsarCLS.FrmVenda <> "Entrega" Then
-                            If UsarCLS.FrmVenda <> "Cartão" Or UsarCLS.Config_Cartao_Pre_Pago = False Then
+                    If ComCLS.Config_Conta_Imprimir_Via_Cliente_Pendura = True Then
+                        If ComCLS.FrmVenda <> "Entrega" Then
+                            If ComCLS.FrmVenda <> "Cartão" Or ComCLS.Config_Cartao_Pre_Pago = False Then
 
                                 ' ArrayFiado is 1-based and ends at the first empty Codigo. A
                                 ' print failure aborts after any earlier receipts have already
@@ -1098,15 +1102,15 @@ FinallyDeuCertoIra:
                                 X9 = 1
                                 DTHProcessado = CDate2(Now()) & Space(1) & CHora2(Now())
                                 Do While ArrayFiado(X9).Codigo <> ""
-                                    If UsarCLS.ImprimeComprovanteFiado(UsarCLS.ConexaoDados, "CAIXA", UsarCLS.arqConfig, ArrayFiado(X9).Codigo, UsarCLS.ConfigUsuarioNome, ArrayFiado(X9).Preco, ArrayFiado(X9).Loja, DTHProcessado, ArrayFiado(X9).Saldo) = True Then
+                                    If ComCLS.ImprimeComprovanteFiado(ComCLS.ConexaoDados, "CAIXA", ComCLS.arqConfig, ArrayFiado(X9).Codigo, ComCLS.ConfigUsuarioNome, ArrayFiado(X9).Preco, ArrayFiado(X9).Loja, DTHProcessado, ArrayFiado(X9).Saldo) = True Then
                                         FrmNullo()
                                         X9 = X9 + 1
                                     Else
                                         FinallyPagamento = False
                                         Exit Function
                                     End If
-                                    If UsarCLS.UsandoECF = True And UsarCLS.TextoCaixaECF <> "" AndAlso ECF_OK = True Then
-                                        If UsarECF.ImprimeRelatorioGerencialECF(UsarCLS.Config_Perifericos_Modelo_ECF, UsarCLS.TextoCaixaECF, "CONTA ASSINADA", UsarCLS.ConfigEstado, UsarCLS.ComPAF, UsarCLS.Config_Perifericos_Serie_ECF, UsarCLS.ConexaoDadosLocal, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.CaixaNumero, UsarCLS.ConfigLoja, UsarCLS.Config_Perifericos_Numero_ECF, True) = False Then
+                                    If ComCLS.UsandoECF = True And ComCLS.TextoCaixaECF <> "" AndAlso ECF_OK = True Then
+                                        If UsarECF.ImprimeRelatorioGerencialECF(ComCLS.Config_Perifericos_Modelo_ECF, ComCLS.TextoCaixaECF, "CONTA ASSINADA", ComCLS.ConfigEstado, ComCLS.comTempECF, ComCLS.Config_Perifericos_Serie_ECF, ComCLS.ConexaoDadosLocal, ComCLS.Config_Data_Movimento_ECF, ComCLS.CaixaNumero, ComCLS.ConfigLoja, ComCLS.Config_Perifericos_Numero_ECF, True, ComCLS.Verifica_GECF_Remoto) = False Then
                                             FinallyPagamento = False
                                             Exit Function
                                         End If
@@ -1117,11 +1121,11 @@ FinallyDeuCertoIra:
                     End If
                 End If
 
-                If UsarCLS.Config_Conta_Imprimir_Recibo_Pagamento = True Then
+                If ComCLS.Config_Conta_Imprimir_Recibo_Pagamento = True Then
                     imprimeComprovante()
                 End If
 
-                If CalculoComissao() = True Then
+                If CalculoComissao(guidVendaGravarTexto, False) = True Then
                     FrmOkComissao = True
                 Else
                     FalhouGravacao = True
@@ -1131,7 +1135,7 @@ FinallyDeuCertoIra:
 DefinePagamento:
                 ' The credit path joins here. The ECF flags decide how PagamentoDefine records the
                 ' tenders.
-                If PagamentoDefine(EncerrouECFOK, ImprimeuCupom) = True Then
+                If PagamentoDefine(EncerrouECFOK, ImprimeuCupom, guidVendaGravarTexto, ModoBackGround) = True Then
                     FrmOkCaixa = True
                 Else
                     FalhouGravacao = True
@@ -1140,16 +1144,16 @@ DefinePagamento:
 
                 ' Credit sales stop after the payment record. Everything below applies only to
                 ' bills.
-                If UsarCLS.FrmVenda <> "Crédito" Then
+                If ComCLS.FrmVenda <> "Crédito" Then
 
                     Dim ECFNum As String
                     Dim ECFSerial As String
                     ' Serial and number are stored only when the ECF actually worked. Sales made
                     ' in emergency mode store them empty.
-                    If UsarCLS.UsandoECF = True Then
+                    If ComCLS.UsandoECF = True Then
                         If ECF_OK = True Then
-                            ECFSerial = UsarCLS.Config_Perifericos_Serie_ECF
-                            ECFNum = UsarCLS.Config_Perifericos_Numero_ECF
+                            ECFSerial = ComCLS.Config_Perifericos_Serie_ECF
+                            ECFNum = ComCLS.Config_Perifericos_Numero_ECF
                         Else
                             ECFSerial = ""
                             ECFNum = ""
@@ -1163,16 +1167,16 @@ DefinePagamento:
                     dtsPendura = New DataSet
                     ' TOP 1 returns at most one row. Its document is appended after any existing
                     ' one with "|", such as "111|222".
-                    dtsPendura = UsarCLS.RetornaDataSet(UsarCLS.ConexaoDados, "SELECT TOP 1 * FROM [Divide Cupom CPF CNPJ] WHERE [Mesa] = " & UsarCLS.C_numCampo(arzNumero, False) & " ORDER BY [Inteiro] DESC", False)
+                    dtsPendura = ComCLS.RetornaDataSet(ComCLS.ConexaoDados, "SELECT TOP 1 * FROM [Divide Cupom CPF CNPJ] WHERE [Mesa] = " & ComCLS.C_numCampo(arzNumero, False) & " ORDER BY [Inteiro] DESC", False)
 
                     Dim V As Integer
                     For V = 0 To dtsPendura.Tables(0).Rows.Count - 1
 
                         If IsDBNull(dtsPendura.Tables(0).Rows(V).Item("CPF ou CNPJ")) = False Then
-                            If CPFClienteECF = "" Then
-                                CPFClienteECF = dtsPendura.Tables(0).Rows(V).Item("CPF ou CNPJ")
+                            If ClienteEcfNfe.CPF = "" Then
+                                ClienteEcfNfe.CPF = dtsPendura.Tables(0).Rows(V).Item("CPF ou CNPJ")
                             Else
-                                CPFClienteECF = CPFClienteECF + ("|" & dtsPendura.Tables(0).Rows(V).Item("CPF ou CNPJ"))
+                                ClienteEcfNfe.CPF = ClienteEcfNfe.CPF + ("|" & dtsPendura.Tables(0).Rows(V).Item("CPF ou CNPJ"))
                             End If
                         End If
                     Next
@@ -1184,9 +1188,9 @@ DefinePagamento:
 
                     End Try
 
-                    If UsarCLS.FrmVenda = "Entrega" Then
+                    If ComCLS.FrmVenda = "Entrega" Then
 
-                        If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "DELETE FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = " & UsarCLS.C_numCampo(ModuloClienteCodigo, False) & " AND [Loja Cliente] = " & UsarCLS.C_numCampo(ModuloClienteLoja, False), False) = False Then
+                        If ComCLS.QueryExecuteBD(ComCLS.ConexaoDados, "DELETE FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = " & ComCLS.C_numCampo(ModuloClienteCodigo, False) & " AND [Loja Cliente] = " & ComCLS.C_numCampo(ModuloClienteLoja, False), False) = False Then
                             FinallyPagamento = True
                             Exit Function
                         End If
@@ -1194,24 +1198,24 @@ DefinePagamento:
 
                     Dim Dividido As Boolean
                     Dim Count As String
-                    If UsarCLS.ProcuraCampoBD1("Dividido", UsarCLS.ConexaoDados, "SELECT COUNT([Mesa]) as [Dividido] FROM [Divide Cupom] WHERE [Mesa] = " & UsarCLS.C_numCampo(arzNumero, False), False) = False Then
+                    If ComCLS.ProcuraCampoBD1("Dividido", ComCLS.ConexaoDados, "SELECT COUNT([Mesa]) as [Dividido] FROM [Divide Cupom] WHERE [Mesa] = " & ComCLS.C_numCampo(arzNumero, False), False) = False Then
                         FinallyPagamento = False
                         Exit Function
                     Else
                         ' More than one split row marks the sale as divided. Example: 3 rows give
                         ' Dividido True and Count "3", while 0 or 1 rows give False and "0".
-                        If C_dblCampo(UsarCLS.Retorno1) <= 1 Then
+                        If C_dblCampo(ComCLS.Retorno1) <= 1 Then
                             Dividido = False
                             Count = 0
                         Else
                             Dividido = True
-                            Count = UsarCLS.Retorno1
+                            Count = ComCLS.Retorno1
                         End If
                     End If
 
                     ' From here each recording step sets its FrmOk flag. A failure sets
                     ' FalhouGravacao for the Finally block.
-                    If UsarCLS.ProdutoInsertVendido(UsarCLS.ConexaoDadosLocal, arzNumero, UsarCLS.CupomPgto, UsarCLS.FrmVenda, UsarCLS.ConfigUsuarioNome, UsarCLS.ConfigLoja, UsarCLS.ConfigDataCaixa, UsarCLS.CaixaNumero, txtCortesia.Text, txtDinheiro.Text, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, arzCOOUsado, ValorComplementoConsumo, UsarCLS.ConfigPeriodo, CPFClienteECF, ECFSerial, ECFNum, NumeroNFD, clFldCodigo, Dividido, Count, UsarCLS.NumeroBNF, UsarCLS.SerieBNF, UsarCLS.SubserieBNF, UsarCLS.Config_Data_Movimento_ECF, False) = True Then
+                    If ComCLS.ProdutoInsertVendido(ComCLS.ConexaoDadosLocal, arzNumero, ComCLS.CupomPgto, ComCLS.FrmVenda, ComCLS.ConfigUsuarioNome, ComCLS.ConfigLoja, ComCLS.ConfigDataCaixa, ComCLS.CaixaNumero, txtCortesia.Text, txtDinheiro.Text, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, arzCOOUsado, ValorComplementoConsumo, ComCLS.ConfigPeriodo, ClienteEcfNfe.CPF, ECFSerial, ECFNum, NumeroNFD, clFldCodigo, Dividido, Count, ComCLS.NumeroBNF, ComCLS.SerieBNF, ComCLS.SubserieBNF, ComCLS.Config_Data_Movimento_ECF, False) = True Then
                         FrmOkProduto = True
                     Else
                         FalhouGravacao = True
@@ -1219,7 +1223,7 @@ DefinePagamento:
                     End If
 
                     If C_dblCampo(txtDesconto.Text) <> 0 Then
-                        If UsarCLS.DescontoInsert(UsarCLS.ConexaoDadosLocal, UsarCLS.ConexaoDados, txtDesconto.Text, txtTotal.Text, Nullo, UsarCLS.ConfigPeriodo, arzNumero, Nullo, UsarCLS.ConfigLoja, UsarCLS.ConfigDataCaixa, UsarCLS.CaixaNumero, False, UsarCLS.FrmVenda, False) = True Then
+                        If ComCLS.DescontoInsert(ComCLS.ConexaoDadosLocal, ComCLS.ConexaoDados, txtDesconto.Text, txtTotal.Text, Nullo, ComCLS.ConfigPeriodo, arzNumero, Nullo, ComCLS.ConfigLoja, ComCLS.ConfigDataCaixa, ComCLS.CaixaNumero, False, ComCLS.FrmVenda, False) = True Then
                             FrmOkDesconto = True
                         Else
                             FalhouGravacao = True
@@ -1227,8 +1231,8 @@ DefinePagamento:
                         End If
                     End If
 
-                    If ReadConfig("Live", "Sim", "0", UsarCLS.arqConfig) = "1" Then
-                        If UsarCLS.TableLiveInsert(UsarCLS.ConexaoDados, UsarCLS.CupomPgto, UsarCLS.ConfigNomeRede(True), False, False, UsarCLS.ConfigDataCaixa, UsarCLS.CaixaNumero, UsarCLS.ConfigLoja, False, UsarCLS.ConfigCxUnificado) = True Then
+                    If ReadConfig("Live", "Sim", "0", ComCLS.arqConfig) = "1" Then
+                        If ComCLS.TableLiveInsert(ComCLS.ConexaoDados, ComCLS.CupomPgto, ComCLS.ConfigNomeRede(True), False, False, ComCLS.ConfigDataCaixa, ComCLS.CaixaNumero, ComCLS.ConfigLoja, False, ComCLS.ConfigCxUnificado) = True Then
                             FrmOkLive = True
                         Else
                             FalhouGravacao = True
@@ -1237,8 +1241,8 @@ DefinePagamento:
                     End If
 
                     If C_dblCampo(txtDesconto.Text) <> 0 Then
-                        If UsarCLS.Config_Geral_Galetos = True Then
-                            If UsarCLS.FidelidadeInsert(UsarCLS.ConexaoDadosLocal, UsarCLS.ConexaoDados, Now(), UsarCLS.ConfigDataCaixa, UsarCLS.ConfigLoja, FormataPreco(C_dblCampo(txtTotal.Text) + C_dblCampo(txtDesconto.Text)), txtDesconto.Text, UsarCLS.CupomPgto, UsarCLS.CaixaNumero, True) = True Then
+                        If ComCLS.Config_Geral_Galetos = True Then
+                            If ComCLS.FidelidadeInsert(ComCLS.ConexaoDadosLocal, ComCLS.ConexaoDados, Now(), ComCLS.ConfigDataCaixa, ComCLS.ConfigLoja, FormataPreco(C_dblCampo(txtTotal.Text) + C_dblCampo(txtDesconto.Text)), txtDesconto.Text, ComCLS.CupomPgto, ComCLS.CaixaNumero, True, guidVendaGravarTexto) = True Then
                                 FrmOkFidelidade = True
                             Else
                                 FalhouGravacao = True
@@ -1251,7 +1255,7 @@ DefinePagamento:
                     ' ValorCV is non-zero here only when a voucher was issued, since change paid
                     ' in cash zeroed it.
                     If TrocoEmRepique = False And C_dblCampo(ValorCV) <> 0 Then
-                        If UsarCLS.ContraValeInsert(UsarCLS.ConexaoDadosLocal, Now(), UsarCLS.ConfigUsuarioNome, ValorCV, UsarCLS.ConfigPeriodo, UsarCLS.ConfigDataCaixa, UsarCLS.ConfigLoja, UsarCLS.FrmVenda, UsarCLS.CupomPgto, UsarCLS.CaixaNumero, False) = True Then
+                        If ComCLS.ContraValeInsert(ComCLS.ConexaoDadosLocal, Now(), ComCLS.ConfigUsuarioNome, ValorCV, ComCLS.ConfigPeriodo, ComCLS.ConfigDataCaixa, ComCLS.ConfigLoja, ComCLS.FrmVenda, ComCLS.CupomPgto, ComCLS.CaixaNumero, False) = True Then
                             FrmOkContravale = True
                         Else
                             FalhouGravacao = True
@@ -1259,9 +1263,9 @@ DefinePagamento:
                         End If
                     End If
 
-                    If UsarCLS.FrmVenda = "Cartão" Then
-                        If UsarCLS.Config_Cartao_Bloquear_Apos_Venda = True Or UsarCLS.Config_Cartao_Cadastro_Portaria = True Or UsarCLS.Config_Cartao_Necessario_Gerar_Cartoes = True Then
-                            If UsarCLS.CartaoPagoInsert(UsarCLS.ConexaoDados, arzNumero, UsarCLS.CaixaNumero, UsarCLS.CupomPgto, UsarCLS.ConfigDataCaixa, UsarCLS.ConfigLoja, UsarCLS.ConfigPeriodo) = True Then
+                    If ComCLS.FrmVenda = "Cartão" Then
+                        If ComCLS.Config_Cartao_Bloquear_Apos_Venda = True Or ComCLS.Config_Cartao_Cadastro_Portaria = True Or ComCLS.Config_Cartao_Necessario_Gerar_Cartoes = True Then
+                            If ComCLS.CartaoPagoInsert(ComCLS.ConexaoDados, arzNumero, ComCLS.CaixaNumero, ComCLS.CupomPgto, ComCLS.ConfigDataCaixa, ComCLS.ConfigLoja, ComCLS.ConfigPeriodo, guidVendaGravarTexto) = True Then
                                 FrmOkCartao = True
                             Else
                                 FalhouGravacao = True
@@ -1274,16 +1278,16 @@ DefinePagamento:
                     If ComFDLE.clOkFidelidade = True Then
                         ' Points earned are the item points times the quantity not yet redeemed.
                         ' Example: 5 points, quantity 3, 1 redeemed gives 10.
-                        If UsarCLS.CampoOptional(UsarCLS.ConexaoDados, "SELECT SUM([Pontos] * ([Quantidade] - [Abateu Ponto])) as [Pontos] FROM [Movimentação] WHERE [Mesa] = " & UsarCLS.C_numCampo(arzNumero, False), False, True, "Pontos") = False Then
+                        If ComCLS.CampoOptional(ComCLS.ConexaoDados, "SELECT SUM([Pontos] * ([Quantidade] - [Abateu Ponto])) as [Pontos] FROM [Movimentação] WHERE [Mesa] = " & ComCLS.C_numCampo(arzNumero, False), False, True, "Pontos") = False Then
                             FalhouGravacao = True
                             Exit Function
                         End If
                         Dim PontosGanhos As String
                         FrmNullo()
-                        PontosGanhos = UsarCLS.Retorno1
+                        PontosGanhos = ComCLS.Retorno1
                         ' The loyalty balance is updated only when points were used or earned.
                         If C_dblCampo(clFldUsado) <> 0 Or C_dblCampo(PontosGanhos) <> 0 Then
-                            If ComFDLE.AlteraPt(clFldCodigo, PontosGanhos, clFldUsado, Now(), UsarCLS.ConfigLoja) = False Then
+                            If ComFDLE.AlteraPt(clFldCodigo, PontosGanhos, clFldUsado, Now(), ComCLS.ConfigLoja) = False Then
                                 FalhouGravacao = True
                                 Exit Function
                             End If
@@ -1293,15 +1297,15 @@ DefinePagamento:
 
                     'Inserting Cliente
 
-                    If UsarCLS.PontoColocaCliente(UsarCLS.ConexaoDadosLocal, UsarCLS.ConexaoDados, UsarCLS.CupomPgto, UsarCLS.CaixaNumero, UsarCLS.ConfigDataCaixa, UsarCLS.ConfigLoja, True, True, UsarCLS.ServidorDados, False) = True Then
+                    If ComCLS.PontoColocaCliente(ComCLS.ConexaoDadosLocal, ComCLS.ConexaoDados, ComCLS.CupomPgto, ComCLS.CaixaNumero, ComCLS.ConfigDataCaixa, ComCLS.ConfigLoja, True, True, ComCLS.ServidorDados, False) = True Then
                         FrmOkCliente = True
                     Else
                         FalhouGravacao = True
                         Exit Function
                     End If
 
-                    If UsarCLS.FrmVenda = "Mesa" Or UsarCLS.FrmVenda = "Cartão" Then
-                        If UsarCLS.GiroMesaInsert(UsarCLS.ConexaoDadosLocal, UsarCLS.ConfigLoja, UsarCLS.ConfigDataCaixa, UsarCLS.ConfigPeriodo, UsarCLS.CaixaNumero, arzNumero, UsarCLS.CupomPgto, CalculaTotalPago(), False, True) = True Then
+                    If ComCLS.FrmVenda = "Mesa" Or ComCLS.FrmVenda = "Cartão" Then
+                        If ComCLS.GiroMesaInsert(ComCLS.ConexaoDadosLocal, ComCLS.ConfigLoja, ComCLS.ConfigDataCaixa, ComCLS.ConfigPeriodo, ComCLS.CaixaNumero, arzNumero, ComCLS.CupomPgto, CalculaTotalPago(), False, True, guidVendaGravarTexto) = True Then
                             FrmOkGiro = True
                         Else
                             FalhouGravacao = True
@@ -1309,12 +1313,12 @@ DefinePagamento:
                         End If
                     End If
 
-                    If UsarCLS.FrmVenda = "Cartão" And UsarCLS.Config_Cartao_Imprimi_Free_Pass = True Then
+                    If ComCLS.FrmVenda = "Cartão" And ComCLS.Config_Cartao_Imprimi_Free_Pass = True Then
                         Dim Vagrupada As Integer
                         Vagrupada = 0
-                        If UsarCLS.PassImprimeFREE(UsarCLS.ConexaoDados, "CAIXA", UsarCLS.arqConfig, arzNumero, UsarCLS.Config_Perifericos_Modelo_ECF, UsarCLS.TerminalNumero) = True Then
-                            If UsarCLS.UsandoECF = True And UsarCLS.TextoCaixaECF <> "" AndAlso ECF_OK = True Then
-                                If UsarECF.ImprimeRelatorioGerencialECF(UsarCLS.Config_Perifericos_Modelo_ECF, UsarCLS.TextoCaixaECF, "GERAL", UsarCLS.ConfigEstado, UsarCLS.ComPAF, UsarCLS.Config_Perifericos_Serie_ECF, UsarCLS.ConexaoDadosLocal, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.CaixaNumero, UsarCLS.ConfigLoja, UsarCLS.Config_Perifericos_Numero_ECF, True) = False Then
+                        If ComCLS.PassImprimeFREE(ComCLS.ConexaoDados, "CAIXA", ComCLS.arqConfig, arzNumero, ComCLS.Config_Perifericos_Modelo_ECF, ComCLS.TerminalNumero) = True Then
+                            If ComCLS.UsandoECF = True And ComCLS.TextoCaixaECF <> "" AndAlso ECF_OK = True Then
+                                If UsarECF.ImprimeRelatorioGerencialECF(ComCLS.Config_Perifericos_Modelo_ECF, ComCLS.TextoCaixaECF, "GERAL", ComCLS.ConfigEstado, ComCLS.comTempECF, ComCLS.Config_Perifericos_Serie_ECF, ComCLS.ConexaoDadosLocal, ComCLS.Config_Data_Movimento_ECF, ComCLS.CaixaNumero, ComCLS.ConfigLoja, ComCLS.Config_Perifericos_Numero_ECF, True, ComCLS.Verifica_GECF_Remoto) = False Then
                                     If MsgBox("Ocorreu um erro ao imprimir o free pass no ECF, deseja prosseguir mesmo assim ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "ECF") <> MsgBoxResult.Yes Then
                                         FinallyPagamento = False
                                         Exit Function
@@ -1335,12 +1339,12 @@ DefinePagamento:
 
                         Dim dtsMesasAgrupad As DataSet
                         dtsMesasAgrupad = New DataSet
-                        dtsMesasAgrupad = UsarCLS.RetornaDataSet(UsarCLS.ConexaoDados, "Execute Vendas_Seleciona_Mesa_Agrupada " & UsarCLS.C_numCampo(arzNumero, False), False)
+                        dtsMesasAgrupad = ComCLS.RetornaDataSet(ComCLS.ConexaoDados, "Execute Vendas_Seleciona_Mesa_Agrupada " & ComCLS.C_numCampo(arzNumero, False), False)
                         For Vagrupada = 0 To dtsMesasAgrupad.Tables(0).Rows.Count - 1
                             If IsDBNull(dtsMesasAgrupad.Tables(0).Rows(Vagrupada).Item("Mesa Agrupada")) = False Then
-                                If UsarCLS.PassImprimeFREE(UsarCLS.ConexaoDados, "CAIXA", UsarCLS.arqConfig, dtsMesasAgrupad.Tables(0).Rows(Vagrupada).Item("Mesa Agrupada"), UsarCLS.Config_Perifericos_Modelo_ECF, UsarCLS.TerminalNumero) = True Then
-                                    If UsarCLS.UsandoECF = True And UsarCLS.TextoCaixaECF <> "" AndAlso ECF_OK = True Then
-                                        If UsarECF.ImprimeRelatorioGerencialECF(UsarCLS.Config_Perifericos_Modelo_ECF, UsarCLS.TextoCaixaECF, "GERAL", UsarCLS.ConfigEstado, UsarCLS.ComPAF, UsarCLS.Config_Perifericos_Serie_ECF, UsarCLS.ConexaoDadosLocal, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.CaixaNumero, UsarCLS.ConfigLoja, UsarCLS.Config_Perifericos_Numero_ECF, True) = False Then
+                                If ComCLS.PassImprimeFREE(ComCLS.ConexaoDados, "CAIXA", ComCLS.arqConfig, dtsMesasAgrupad.Tables(0).Rows(Vagrupada).Item("Mesa Agrupada"), ComCLS.Config_Perifericos_Modelo_ECF, ComCLS.TerminalNumero) = True Then
+                                    If ComCLS.UsandoECF = True And ComCLS.TextoCaixaECF <> "" AndAlso ECF_OK = True Then
+                                        If UsarECF.ImprimeRelatorioGerencialECF(ComCLS.Config_Perifericos_Modelo_ECF, ComCLS.TextoCaixaECF, "GERAL", ComCLS.ConfigEstado, ComCLS.comTempECF, ComCLS.Config_Perifericos_Serie_ECF, ComCLS.ConexaoDadosLocal, ComCLS.Config_Data_Movimento_ECF, ComCLS.CaixaNumero, ComCLS.ConfigLoja, ComCLS.Config_Perifericos_Numero_ECF, True, ComCLS.Verifica_GECF_Remoto) = False Then
                                             If MsgBox("Ocorreu um erro ao imprimir o free pass no ECF, deseja prosseguir mesmo assim ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "ECF") = MsgBoxResult.Yes Then
                                                 ' Continuing after a grouped table fails stops the
                                                 ' loop. Answering No aborts the payment.
@@ -1366,11 +1370,11 @@ DefinePagamento:
                     End If
 FimFreePass:
 
-                    If UsarCLS.FrmVenda = "Entrega" Then
+                    If ComCLS.FrmVenda = "Entrega" Then
                         ' The receipt is sent to the delivery centre only from a store that is not
                         ' itself the centre.
-                        If UsarCLS.Config_Entrega_Central_de_Entrega_Habilitado = True And UsarCLS.Config_Entrega_Central_de_Entrega_Central = False Then
-                            If UsarCLS.PedidoRecediboCEInsert(UsarCLS.ConexaoDados, UsarCLS.CupomPgto, False) = False Then
+                        If ComCLS.Config_Entrega_Central_de_Entrega_Habilitado = True And ComCLS.Config_Entrega_Central_de_Entrega_Central = False Then
+                            If ComCLS.PedidoRecediboCEInsert(ComCLS.ConexaoDados, ComCLS.CupomPgto, False, guidVendaGravarTexto) = False Then
                                 FinallyPagamento = False
                                 Exit Function
                             End If
@@ -1380,7 +1384,7 @@ FimFreePass:
 
                     ' The order is deleted as the last database step, after every record that
                     ' refers to it has been written.
-                    If UsarCLS.RecebimentoPedidoDelete(UsarCLS.ConexaoDados, arzNumero, CartaoDeleta, UsarCLS.CupomPgto, False) = False Then
+                    If ComCLS.RecebimentoPedidoDelete(ComCLS.ConexaoDados, arzNumero, CartaoDeleta, ComCLS.CupomPgto, False) = False Then
                         FinallyPagamento = False
                         Exit Function
                     End If
@@ -1394,8 +1398,8 @@ FimFreePass:
 
                 Try
                     ' Display errors are ignored because the sale is already complete.
-                    If UsarCLS.Config_Perifericos_Display_Torre <> "" Then
-                        PreparaDisplay2(IO1)
+                    If ComCLS.Config_Perifericos_Display_Torre <> "" Then
+                        PreparaDisplay2()
                     End If
                 Catch ex As Exception
 
@@ -1415,16 +1419,16 @@ FimFreePass:
                 ' CupomDuplicadoPrevine is then called in error mode with the FrmOkCliente result,
                 ' mirroring the call at 173.
                 If FalhouGravacao = True Then
-                    UsarCLS.CupomDuplicadoPrevine(UsarCLS.ConexaoDadosLocal, UsarCLS.ConexaoDados, UsarCLS.CupomPgto, UsarCLS.CaixaNumero, UsarCLS.ConfigDataCaixa, UsarCLS.ConfigLoja, "ERRO NO RECEBIMENTO", FrmOkCliente, CPFClienteECF, arzNumero, NumeroNFD, True)
+                    ComCLS.CupomDuplicadoPrevine(ComCLS.ConexaoDadosLocal, ComCLS.ConexaoDados, ComCLS.CupomPgto, ComCLS.CaixaNumero, ComCLS.ConfigDataCaixa, ComCLS.ConfigLoja, "ERRO NO RECEBIMENTO", FrmOkCliente, ClienteEcfNfe.CPF, arzNumero, NumeroNFD, True, guidVendaGravarTexto)
                 End If
 
                 ' For counter sales the order is reopened, the account cancelled and one
                 ' cancellation slip printed per open [Contador Inteiros]. The text depends on
                 ' erroencerra, which the ECF failure paths set and the database failure paths
                 ' leave False.
-                If InStr(UsarCLS.FrmVenda, "Balcão") <> 0 Then
+                If InStr(ComCLS.FrmVenda, "Balcão") <> 0 Then
                     If passouF3 = True Then
-                        UsarCLS.DesencerrarPedido(UsarCLS.ConexaoDados, arzNumero, UsarCLS.TerminalNumero, False)
+                        Pdv.Pdv.DesencerrarPedido(ComCLS.ConexaoDados, arzNumero, ComCLS.TerminalNumero, False)
                     End If
 
                     Dim W As Integer
@@ -1433,28 +1437,28 @@ FimFreePass:
                     ' all carry the same time.
                     Dim DataSubQuery As String = Now()
                     If FrmBalcao = True Then
-                        If UsarCLS.CampoOptional(UsarCLS.ConexaoDados, "SELECT [Nº Cupom] FROM [Contas Fechadas] WHERE [Mesa] = " & UsarCLS.C_numCampo(arzNumero, False), False, False, "Nº Cupom") = True Then
+                        If ComCLS.CampoOptional(ComCLS.ConexaoDados, "SELECT [Nº Cupom] FROM [Contas Fechadas] WHERE [Mesa] = " & ComCLS.C_numCampo(arzNumero, False), False, False, "Nº Cupom") = True Then
 
                             If erroencerra = False Then
-                                UsarCLS.NumeroCancelaConta(UsarCLS.ConexaoDadosLocal, UsarCLS.ConexaoDados, arzNumero, "ERRO NO RECEBIMENTO DA CONTA", UsarCLS.ConfigUsuarioNome, UsarCLS.ConfigLoja, DataSubQuery, UsarCLS.ConfigDataCaixa, False, UsarCLS.CaixaNumero, UsarCLS.FrmVenda, True)
+                                ComCLS.NumeroCancelaConta(ComCLS.ConexaoDadosLocal, ComCLS.ConexaoDados, arzNumero, "ERRO NO RECEBIMENTO DA CONTA", ComCLS.ConfigUsuarioNome, ComCLS.ConfigLoja, DataSubQuery, ComCLS.ConfigDataCaixa, False, ComCLS.CaixaNumero, ComCLS.FrmVenda, True)
                             Else
-                                UsarCLS.NumeroCancelaConta(UsarCLS.ConexaoDadosLocal, UsarCLS.ConexaoDados, arzNumero, "ERRO NO ECF: VERIFIQUE PAPEL; CABO; ENERGIA.", UsarCLS.ConfigUsuarioNome, UsarCLS.ConfigLoja, DataSubQuery, UsarCLS.ConfigDataCaixa, False, UsarCLS.CaixaNumero, UsarCLS.FrmVenda, True)
+                                ComCLS.NumeroCancelaConta(ComCLS.ConexaoDadosLocal, ComCLS.ConexaoDados, arzNumero, "ERRO NO ECF: VERIFIQUE PAPEL; CABO; ENERGIA.", ComCLS.ConfigUsuarioNome, ComCLS.ConfigLoja, DataSubQuery, ComCLS.ConfigDataCaixa, False, ComCLS.CaixaNumero, ComCLS.FrmVenda, True)
                             End If
 
                             Dim dtsFrmBalcao As DataSet
                             dtsFrmBalcao = New DataSet
-                            dtsFrmBalcao = UsarCLS.RetornaDataSet(UsarCLS.ConexaoDados, "SELECT DISTINCT([Contador Inteiros]) FROM [Movimentação] WHERE [Mesa] = " & UsarCLS.C_numCampo(arzNumero, False) & " AND [Encerrado] = 0", False)
+                            dtsFrmBalcao = ComCLS.RetornaDataSet(ComCLS.ConexaoDados, "SELECT DISTINCT([Contador Inteiros]) FROM [Movimentação] WHERE [Mesa] = " & ComCLS.C_numCampo(arzNumero, False) & " AND [Encerrado] = 0", False)
 
                             For W = 0 To dtsFrmBalcao.Tables(0).Rows.Count - 1
                                 If erroencerra = False Then
-                                    UsarCLS.CancelamentoPedidoImprime(UsarCLS.ConexaoDados, "CAIXA", UsarCLS.arqConfig, arzNumero, dtsFrmBalcao.Tables(0).Rows(W).Item("Contador Inteiros"), UsarCLS.ConfigUsuarioNome, DataSubQuery, UsarCLS.FrmVenda, "ERRO NO RECEBIMENTO DA CONTA", 0, False, False, UsarCLS.CupomPgto, UsarCLS.NomeTelaBalcao, UsarCLS.TerminalNumero)
+                                    ComCLS.CancelamentoPedidoImprime(ComCLS.ConexaoDados, "CAIXA", ComCLS.arqConfig, arzNumero, dtsFrmBalcao.Tables(0).Rows(W).Item("Contador Inteiros"), ComCLS.ConfigUsuarioNome, DataSubQuery, ComCLS.FrmVenda, "ERRO NO RECEBIMENTO DA CONTA", 0, False, False, ComCLS.CupomPgto, ComCLS.NomeTelaBalcao, ComCLS.TerminalNumero, False, Licenca_Terminal_Lancamento, False)
                                 Else
-                                    UsarCLS.CancelamentoPedidoImprime(UsarCLS.ConexaoDados, "CAIXA", UsarCLS.arqConfig, arzNumero, dtsFrmBalcao.Tables(0).Rows(W).Item("Contador Inteiros"), UsarCLS.ConfigUsuarioNome, DataSubQuery, UsarCLS.FrmVenda, "ERRO NO ECF", 0, False, False, UsarCLS.CupomPgto, UsarCLS.NomeTelaBalcao, UsarCLS.TerminalNumero)
+                                    ComCLS.CancelamentoPedidoImprime(ComCLS.ConexaoDados, "CAIXA", ComCLS.arqConfig, arzNumero, dtsFrmBalcao.Tables(0).Rows(W).Item("Contador Inteiros"), ComCLS.ConfigUsuarioNome, DataSubQuery, ComCLS.FrmVenda, "ERRO NO ECF", 0, False, False, ComCLS.CupomPgto, ComCLS.NomeTelaBalcao, ComCLS.TerminalNumero, False, Licenca_Terminal_Lancamento, False)
                                 End If
 
                             Next W
                             If passouF3 = True Then
-                                UsarCLS.DesencerrarPedido(UsarCLS.ConexaoDados, arzNumero, UsarCLS.TerminalNumero, True)
+                                Pdv.Pdv.DesencerrarPedido(ComCLS.ConexaoDados, arzNumero, ComCLS.TerminalNumero, True)
                             End If
                         End If
 
