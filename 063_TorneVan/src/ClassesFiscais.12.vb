@@ -132,7 +132,7 @@ Partial Public Class ClassesFiscais
     Public Overloads Function ImprimeRelatorioGerencialECF(ByVal ModeloECF As String, ByRef TextoECF As String, ByVal RelCampo As String, ByVal UF As String,
                                                   ByVal comTempECF As Boolean, ByVal SerieECF As String, ByVal ConnL As String,
                                                   ByVal ConfigDiaECF As String, ByVal arzCaixa As String, ByVal arzLoja As String,
-                                                  ByVal NumeroECF As String, ByVal FechaGerencial As Boolean, Remoto As Boolean,
+                                                  ByVal NumeroECF As String, Optional ByVal FechaGerencial As Boolean = True, Optional Remoto As Boolean = False,
                                                   Optional MostraErro As Boolean = True, Optional ByVal docCliente As String = "") As Boolean
 
 

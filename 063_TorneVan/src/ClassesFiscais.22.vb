@@ -574,9 +574,9 @@ Partial Public Class ClassesFiscais
     Public Function CupomImprimeCancelaECF(ByVal ModeloECF As String, ByVal LojaECF As String, ByVal arzMesa As String,
                                            ByVal UF As String, ByVal SerieECF As String, ByVal VendaBruta As Boolean,
                                            ByVal Terminal As String, ByVal ConferenciaImprime As Boolean,
-                                           ByVal RegimeEspecial As Boolean, ByVal arzCancelado As Boolean,
-                                           ByVal comTempECF As Boolean, ByVal ConnR As String, ByVal NumeroECF As String,
-                                           ByVal ConfigDiaECF As String, ByVal arzCaixa As String, ByVal ConnL As String,
+                                           ByVal RegimeEspecial As Boolean, Optional ByVal arzCancelado As Boolean = False,
+                                           Optional ByVal comTempECF As Boolean = False, Optional ByVal ConnR As String = "", Optional ByVal NumeroECF As String = "",
+                                           Optional ByVal ConfigDiaECF As String = "", Optional ByVal arzCaixa As String = "", Optional ByVal ConnL As String = "",
                                            Optional ByVal BalcaoPendente As Boolean = False
                                            ) As Boolean
         CupomImprimeCancelaECF = False

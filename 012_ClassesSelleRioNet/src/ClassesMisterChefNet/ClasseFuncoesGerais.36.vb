@@ -241,6 +241,68 @@ Partial Public Class ClasseFuncoesGerais
         End Try
     End Function
 
+    ''' <summary>
+    ''' The payment receipt of a paid bill: the bill's values, the payment lines the payment screen
+    ''' built (TextoPagamento) and the service actually paid (ServicoReal), printed on the till's
+    ''' point "CAIXA"; where the terminal prints on the ECF the text, expanded for ModeloECF, is
+    ''' left in TextoCaixaECF instead, which the payment screen prints as a management report.
+    ''' </summary>
+    Public Function imprimeComprovante(ByVal FrmVenda As String, ByVal TextoPagamento As String, ByVal TotalPago As Decimal, ByVal Subtotal As String,
+                                       ByVal Total As String, ByVal ValorMaior As Decimal, ByVal Servico As String, ByVal ServicoReal As String,
+                                       ByVal Mesa As String, ByVal Usuario As String, ByVal CupomPgto As String, ByVal ArqIni As String,
+                                       ByVal ValorComplementoConsumo As Decimal, ByVal Conexao As String, ByVal Terminal As String,
+                                       ByVal Desconto As String, ByVal Caixa As String, ByVal ModeloECF As String) As Boolean
+        Dim strTextoImpressao As String
+        Try
+            TextoCaixaECF = ""
+            Call CarregaFonteImpressao(Conexao, "CAIXA", ArqIni, Terminal)
+
+            strTextoImpressao = Normal & "========================================" & PulaLinhaImpressao
+            strTextoImpressao = strTextoImpressao & Normal & "        COMPROVANTE DE PAGAMENTO        " & PulaLinhaImpressao
+            strTextoImpressao = strTextoImpressao & Normal & "========================================" & PulaLinhaImpressao
+            strTextoImpressao = strTextoImpressao & Normal & Formata_Texto_Fixo(FrmVenda & ": " & Mesa, 24, 1) & Formata_Texto_Fixo("Cupom: " & CupomPgto, 16, 3) & PulaLinhaImpressao
+            strTextoImpressao = strTextoImpressao & Normal & Formata_Texto_Fixo("Caixa: " & Caixa, 16, 1) & Formata_Texto_Fixo(Date.Now.ToString("dd/MM/yyyy HH:mm"), 24, 3) & PulaLinhaImpressao
+            strTextoImpressao = strTextoImpressao & Normal & "Operador: " & Usuario & PulaLinhaImpressao
+            strTextoImpressao = strTextoImpressao & Normal & "----------------------------------------" & PulaLinhaImpressao
+
+            strTextoImpressao = strTextoImpressao & Normal & Formata_Texto_Fixo("SUBTOTAL", 20, 1) & Formata_Texto_Fixo(FormataPreco(Subtotal), 20, 3) & PulaLinhaImpressao
+            If CDbl2(Desconto) > 0 Then
+                strTextoImpressao = strTextoImpressao & Normal & Formata_Texto_Fixo("DESCONTO", 20, 1) & Formata_Texto_Fixo(FormataPreco(Desconto), 20, 3) & PulaLinhaImpressao
+            End If
+            If CDbl2(Servico) > 0 Then
+                strTextoImpressao = strTextoImpressao & Normal & Formata_Texto_Fixo("SERVICO", 20, 1) & Formata_Texto_Fixo(FormataPreco(Servico), 20, 3) & PulaLinhaImpressao
+            End If
+            If ValorComplementoConsumo > 0 Then
+                strTextoImpressao = strTextoImpressao & Normal & Formata_Texto_Fixo("COMPL. CONSUMACAO", 20, 1) & Formata_Texto_Fixo(FormataPreco(ValorComplementoConsumo), 20, 3) & PulaLinhaImpressao
+            End If
+            strTextoImpressao = strTextoImpressao & Normal & Formata_Texto_Fixo("TOTAL", 20, 1) & Formata_Texto_Fixo(FormataPreco(Total), 20, 3) & PulaLinhaImpressao
+            strTextoImpressao = strTextoImpressao & Normal & Formata_Texto_Fixo("TOTAL PAGO", 20, 1) & Formata_Texto_Fixo(FormataPreco(TotalPago), 20, 3) & PulaLinhaImpressao
+            strTextoImpressao = strTextoImpressao & Normal & "========================================" & PulaLinhaImpressao
+
+            strTextoImpressao = strTextoImpressao & TextoPagamento
+
+            If CDbl2(ServicoReal) > 0 Then
+                strTextoImpressao = strTextoImpressao & Normal & Formata_Texto_Fixo("SERVICO PAGO", 20, 1) & Formata_Texto_Fixo(FormataPreco(ServicoReal), 20, 3) & PulaLinhaImpressao
+            End If
+            If ValorMaior > 0 Then
+                strTextoImpressao = strTextoImpressao & Normal & Formata_Texto_Fixo("REPIQUE", 20, 1) & Formata_Texto_Fixo(FormataPreco(ValorMaior), 20, 3) & PulaLinhaImpressao
+            End If
+            strTextoImpressao = strTextoImpressao & Normal & "========================================" & PulaLinhaImpressao
+            strTextoImpressao = strTextoImpressao & Normal & "         COMPROVANTE NAO FISCAL         " & PulaLinhaImpressao
+
+            ' As the till's reports: printed on the ECF when this terminal prints there, else spooled.
+            If VerificaImprimirECF(False) Then
+                TextoCaixaECF = ExpandidoECF(ModeloECF, strTextoImpressao, Expandido, Normal, ArqIni, Terminal)
+                Return True
+            End If
+
+            Return CriarArquivoImpressao(Conexao, "CAIXA", strTextoImpressao, ArqIni, Terminal, False)
+        Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
+        End Try
+    End Function
+
     Public Function ComprovanteTEFNaoFiscalImprime(ByVal strConn As String, ByVal PontoProducao As String, ByVal ArquivoINI As String, ByVal comprovanteTEF As ResultadoTransacaoTEF, Optional ByVal numeroNota As Integer = Nothing, Optional ByVal serieNota As String = "", Optional ByVal qtdeVias As Integer = 1, Optional ByVal cancelamento As Boolean = Nothing) As Boolean
         Dim strTextoImpressao As String
         Dim strVersao As String

@@ -243,6 +243,8 @@ Public Class claHappyHour
                 ' This column name contains a space, unlike the other columns read here.
                 ItemHappyHOur.NomeProduto = Convert.ToString(SD("Nome Produto"))
                 ItemHappyHOur.CodProdutoPai = Convert.ToInt32(SD("CodProdutoPai"))
+                ' The main item's movement counter, which the item is written off against.
+                ItemHappyHOur.ContadorUnico = Convert.ToString(SD("ContadorUnico"))
                 ItemHappyHOur.Mais = "+"
                 ItemHappyHOur.Menos = "-"
                 retListaItensHappyHour.Add(ItemHappyHOur)
