@@ -80,6 +80,53 @@ Partial Public Class FRM_Sintegra
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Generates the Sintegra file of the chosen month for each chosen store (the current store
+    ''' without the multi-store licence) through ProcPAF's Frm_Vendas_Periodo.FrmSintegra, the
+    ''' program's Sintegra writer, and shows the files' text. Open registers of the month stop it.
+    ''' </summary>
+    Private Function frmSintegra() As Boolean
+        Dim result As Boolean = False
+        Try
+            frmClear()
+            If Not abertoCaixa() Then Return False
+
+            Dim dataInicio As Date = DateSerial(CInt(txtAno.Value), CInt(txtMes.Value), 1)
+            Dim lojas As New List(Of String)
+            If Licenca_Multilojas Then
+                For i As Integer = 0 To GridView5.DataRowCount - 1
+                    If GridView5.GetRowCellDisplayText(i, "Marcar") = "Checked" Then lojas.Add(GridView5.GetRowCellDisplayText(i, "Código Loja"))
+                Next
+            Else
+                lojas.Add(ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja)
+            End If
+            If lojas.Count = 0 Then
+                MsgBox("Nenhuma loja selecionada!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
+                Return False
+            End If
+
+            lblAguarde.Visible = True
+            FuncoesDados.FrmEvento()
+            For Each loja As String In lojas
+                Dim arqName As String = ""
+                Dim sintegra As New ProcPAF.Frm_Vendas_Periodo
+                sintegra._LojaSelecionada = loja
+                sintegra._MultiLoja = Licenca_Multilojas
+                sintegra.FrmLoad()
+                sintegra.itemDataUm = Format(dataInicio, "dd/MM/yyyy")
+                sintegra.itemDataDois = Format(dataInicio.AddMonths(1).AddDays(-1), "dd/MM/yyyy")
+                If Not sintegra.FrmSintegra(arqName) Then Exit Try
+                rTxtSintegra.AppendText(System.IO.File.ReadAllText(arqName, System.Text.Encoding.Default) & vbCrLf)
+            Next
+            result = True
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            lblAguarde.Visible = False
+        End Try
+        Return result
+    End Function
+
     Private Sub btnMenuGeraTxtSintegra_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuGeraTxtSintegra.ItemClick
         Try
             Call frmSintegra()
