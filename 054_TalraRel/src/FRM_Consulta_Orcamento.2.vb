@@ -213,7 +213,17 @@ Partial Public Class FRM_Consulta_Orcamento
                 MsgBox("Orçamento não encontrado!", MsgBoxStyle.Information, Config.paf_nome)
                 Exit Sub
             End If
-            gridItens.DataSource = _OrcamentoRelatorio.Itens
+            ' The item grid's columns are the item procedure's own, so it is bound to its rows.
+            Dim itens As New DataTable
+            Using cn As New SqlClient.SqlConnection(Config.ConexaoDados), cmd As New SqlClient.SqlCommand("ITEM_ORCAMENTO_Listar", cn)
+                cmd.CommandType = CommandType.StoredProcedure
+                cmd.Parameters.AddWithValue("@ID_ORCAMENTO", _OrcamentoRelatorio.Numero)
+                cmd.Parameters.AddWithValue("@LOJA", _OrcamentoRelatorio.CodigoLoja)
+                Using da As New SqlClient.SqlDataAdapter(cmd)
+                    da.Fill(itens)
+                End Using
+            End Using
+            gridItens.DataSource = itens
 
             Cursor.Current = Cursors.WaitCursor
             Dim link As New PrintableComponentLink(New PrintingSystem)
@@ -256,5 +266,137 @@ Partial Public Class FRM_Consulta_Orcamento
         gr.Font = fonte
         gr.DrawString(texto, Color.Black, New RectangleF(0, y, gr.ClientPageSize.Width, gr.Font.Height), BorderSide.None)
         y = y + gr.Font.Height
+    End Sub
+
+    Private Sub FRM_Consulta_Orcamento_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        txtDataInicio.DateTime = Now.Date
+        txtDataFim.DateTime = Now.Date
+        cbTipoBusca.SelectedIndex = 0
+    End Sub
+
+    Private Sub btFiltrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btFiltrar.Click
+        Buscar(False)
+    End Sub
+
+    Private Sub btTodos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btTodos.Click
+        txtBuscaRapida.Text = String.Empty
+        cbTipoBusca.SelectedIndex = 0
+        Buscar(True)
+    End Sub
+
+    ''' <summary>
+    ''' Number search takes digits only and no dates; name search takes text and dates; the state
+    ''' searches (open, cancelled, approved) take dates only.
+    ''' </summary>
+    Private Sub cbTipoBusca_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipoBusca.SelectedIndexChanged
+        txtBuscaRapida.Formatacao = If(cbTipoBusca.SelectedIndex = 0, Controles.TextoNumerico.TipoFormatacao.Inteiro, Controles.TextoNumerico.TipoFormatacao.Todos)
+        txtBuscaRapida.Enabled = cbTipoBusca.SelectedIndex <= 1
+        txtDataInicio.Enabled = cbTipoBusca.SelectedIndex > 0
+        txtDataFim.Enabled = cbTipoBusca.SelectedIndex > 0
+        txtBuscaRapida.Text = String.Empty
+        txtBuscaRapida.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the store's quotes (ORCAMENTO_Listar) and keeps those matching the chosen search: the
+    ''' number, or the client name within the creation dates, or the state within the dates.
+    ''' </summary>
+    Private Sub Buscar(ByVal todos As Boolean)
+        Try
+            Dim tabela As New DataTable
+            Using cn As New SqlClient.SqlConnection(Config.ConexaoDados), cmd As New SqlClient.SqlCommand("ORCAMENTO_Listar", cn)
+                cmd.CommandType = CommandType.StoredProcedure
+                cmd.Parameters.AddWithValue("@LOJA", CInt(ClasseFuncoesGerais.ConfigLoja))
+                If Not todos AndAlso cbTipoBusca.SelectedIndex = 0 AndAlso txtBuscaRapida.Text.Trim <> "" Then
+                    cmd.Parameters.AddWithValue("@ID_ORCAMENTO", CInt(txtBuscaRapida.Text.Trim))
+                End If
+                Using da As New SqlClient.SqlDataAdapter(cmd)
+                    da.Fill(tabela)
+                End Using
+            End Using
+
+            Dim linhas As IEnumerable(Of DataRow) = tabela.Rows.Cast(Of DataRow)()
+            If Not todos AndAlso cbTipoBusca.SelectedIndex > 0 Then
+                Dim inicio As Date = txtDataInicio.DateTime.Date
+                Dim fim As Date = txtDataFim.DateTime.Date.AddDays(1)
+                linhas = linhas.Where(Function(r) CDate(r("DTCADASTRO")) >= inicio AndAlso CDate(r("DTCADASTRO")) < fim)
+                If cbTipoBusca.SelectedIndex = 1 Then
+                    linhas = linhas.Where(Function(r) CStr(r("Nome Cliente")).ToUpper.Contains(txtBuscaRapida.Text.Trim.ToUpper))
+                Else
+                    Dim estado As EstadoOrcamento = If(cbTipoBusca.SelectedIndex = 2, EstadoOrcamento.Aberto, If(cbTipoBusca.SelectedIndex = 3, EstadoOrcamento.Cancelado, EstadoOrcamento.Aprovado))
+                    linhas = linhas.Where(Function(r) CInt(r("ESTADO_ORCAMENTO")) = estado)
+                End If
+            End If
+
+            Dim resultado As DataTable = If(linhas.Any, linhas.CopyToDataTable(), tabela.Clone())
+            _SelectedRows = New ArrayList(Enumerable.Repeat(False, resultado.Rows.Count).ToList())
+            GridConsulta.DataSource = resultado
+            If resultado.Rows.Count = 0 Then
+                MsgBox("Nenhum registro encontrado!", MsgBoxStyle.Information, Config.paf_nome)
+            End If
+            GridConsulta.Focus()
+        Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
+        End Try
+    End Sub
+
+    Private Function OrcamentoFocado(ByRef idOrcamento As Integer, ByRef codigoLoja As Integer) As Boolean
+        If GridOrcamentos.FocusedRowHandle < 0 Then
+            MsgBox("Selecione um orçamento!", MsgBoxStyle.Exclamation, Config.paf_nome)
+            Return False
+        End If
+        idOrcamento = Integer.Parse(GridOrcamentos.GetRowCellDisplayText(GridOrcamentos.FocusedRowHandle, "ID_ORCAMENTO"))
+        codigoLoja = Integer.Parse(GridOrcamentos.GetRowCellDisplayText(GridOrcamentos.FocusedRowHandle, "Código Loja"))
+        Return True
+    End Function
+
+    Private Sub btnMenuImprimir_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuImprimir.ItemClick
+        Dim idOrcamento, codigoLoja As Integer
+        If OrcamentoFocado(idOrcamento, codigoLoja) Then GerarRelatorio(True, idOrcamento, codigoLoja)
+    End Sub
+
+    Private Sub btnMenuEnviarEmail_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuEnviarEmail.ItemClick
+        Dim idOrcamento, codigoLoja As Integer
+        If OrcamentoFocado(idOrcamento, codigoLoja) Then GerarRelatorio(False, idOrcamento, codigoLoja)
+    End Sub
+
+    ''' <summary>
+    ''' Cancels the ticked quotes that are still open, the state change FRM_Orcamento's own cancel
+    ''' makes (ORCAMENTO_TrocarEstado, state 1), then lists again.
+    ''' </summary>
+    Private Sub btnMenuCancelar_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuCancelar.ItemClick
+        Try
+            Dim tabela As DataTable = TryCast(GridConsulta.DataSource, DataTable)
+            If tabela Is Nothing Then Exit Sub
+            Dim marcados As New List(Of DataRow)
+            For i As Integer = 0 To Math.Min(tabela.Rows.Count, _SelectedRows.Count) - 1
+                If CBool(_SelectedRows(i)) AndAlso CInt(tabela.Rows(i)("ESTADO_ORCAMENTO")) = EstadoOrcamento.Aberto Then marcados.Add(tabela.Rows(i))
+            Next
+            If marcados.Count = 0 Then
+                MsgBox("Marque os orçamentos abertos a cancelar!", MsgBoxStyle.Exclamation, Config.paf_nome)
+                Exit Sub
+            End If
+            If MsgBox("Cancelar " & marcados.Count & " orçamento(s) ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Config.paf_nome) <> MsgBoxResult.Yes Then Exit Sub
+            Using cn As New SqlClient.SqlConnection(Config.ConexaoDados)
+                cn.Open()
+                For Each linha As DataRow In marcados
+                    Using cmd As New SqlClient.SqlCommand("Execute ORCAMENTO_TrocarEstado @ID_ORCAMENTO, @LOJA, @OPERADOR, 1", cn)
+                        cmd.Parameters.AddWithValue("@ID_ORCAMENTO", CInt(linha("ID_ORCAMENTO")))
+                        cmd.Parameters.AddWithValue("@LOJA", CInt(linha("Código Loja")))
+                        cmd.Parameters.AddWithValue("@OPERADOR", Config.ConfigUsuarioNome)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                Next
+            End Using
+            MsgBox("Orçamento cancelado!", vbInformation, Config.paf_nome)
+            Buscar(False)
+        Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
+        End Try
+    End Sub
+
+    Private Sub btnMenuFim_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuFim.ItemClick
+        _OrcamentoSelecionado = Nothing
+        Me.Close()
     End Sub
 End Class

@@ -111,7 +111,7 @@ Partial Public Class FRM_Pagamento
         ValorCortesia = FuncoesDados.C_decCampo(Me.txtCortesia.Text)
     End Sub
 
-    Private Sub btnReceberBNF_ItemClick()
+    Private Sub btnReceberBNF_ItemClick() Handles btnReceberBNF.ItemClick
         Try
             m_GerarBNF = True
             ' Clearing both TEF fields means ValidaTrocoCartao does not refuse change on this
@@ -133,7 +133,7 @@ Partial Public Class FRM_Pagamento
         End Try
     End Sub
 
-    Private Sub btnBNF_Divide_ItemClick()
+    Private Sub btnBNF_Divide_ItemClick() Handles btnBNF_Divide.ItemClick
         Try
             m_GerarBNF = True
             TipoTEF = ""
@@ -154,7 +154,7 @@ Partial Public Class FRM_Pagamento
         End Try
     End Sub
 
-    Private Sub btnBNF_TEF_ItemClick()
+    Private Sub btnBNF_TEF_ItemClick() Handles btnBNF_TEF.ItemClick
         Try
             m_GerarBNF = True
             ' "OUTROS" goes through the standard TEF flow with the same split check. Any other

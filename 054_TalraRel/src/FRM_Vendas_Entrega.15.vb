@@ -9,7 +9,7 @@ Partial Public Class FRM_Vendas_Entrega
 
 #Region "Acoes Menus"
 
-    Private Sub btnMenuCadastro_Observacoes_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuCadastro_Observacoes_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuCadastro_Observacoes.ItemClick
         Try
             If Not ValidaEmDigitacao(False) Then
                 LimpaeFoco(txtInputDado, False)
@@ -25,7 +25,7 @@ Partial Public Class FRM_Vendas_Entrega
         End Try
     End Sub
 
-    Private Sub btnMenuCadastro_Motivos_Cancelamento_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuCadastro_Motivos_Cancelamento_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuCadastro_Motivos_Cancelamento.ItemClick
         Try
             If Not ValidaEmDigitacao(False) Then
                 LimpaeFoco(txtInputDado, False)
@@ -39,7 +39,7 @@ Partial Public Class FRM_Vendas_Entrega
         End Try
     End Sub
 
-    Private Sub btnMenuCadastro_Grupo_Subgrupo_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuCadastro_Grupo_Subgrupo_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuCadastro_Grupo_Subgrupo.ItemClick
         Try
             If Not ValidaEmDigitacao(False) Then
                 txtInputDado.Focus()
@@ -53,7 +53,7 @@ Partial Public Class FRM_Vendas_Entrega
         End Try
     End Sub
 
-    Private Sub btnMenuCadastro_Funcionarios_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuCadastro_Funcionarios_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuCadastro_Funcionarios.ItemClick
         Try
             If Not ValidaEmDigitacao(False) Then
                 LimpaeFoco(txtInputDado, False)
@@ -67,7 +67,7 @@ Partial Public Class FRM_Vendas_Entrega
         End Try
     End Sub
 
-    Private Sub btnMenuCadastro_Clientes_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuCadastro_Clientes_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuCadastro_Clientes.ItemClick
         Try
             If Not ValidaEmDigitacao(False) Then
                 LimpaeFoco(txtInputDado, False)
@@ -81,7 +81,7 @@ Partial Public Class FRM_Vendas_Entrega
         End Try
     End Sub
 
-    Private Sub btnMenuCadastro_Cartoes_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuCadastro_Cartoes_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuCadastro_Cartoes.ItemClick
         Try
             If Not ValidaEmDigitacao(False) Then
                 LimpaeFoco(txtInputDado, False)
@@ -137,7 +137,7 @@ Partial Public Class FRM_Vendas_Entrega
     End Function
 #End Region
 
-    Private Sub btnMenuAssinadas_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuAssinadas_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuAssinadas.ItemClick
         Try
             ContaAssinadaMenu()
         Catch ex As Exception
@@ -163,7 +163,7 @@ Partial Public Class FRM_Vendas_Entrega
         End Try
     End Sub
 
-    Private Sub btnMenuCancelaDesconto_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuCancelaDesconto_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuCancelaDesconto.ItemClick
         Try
             DescontoCancela(True)
             LimpaeFoco(txtInputDado, False)
@@ -212,7 +212,7 @@ Partial Public Class FRM_Vendas_Entrega
 
 #Region "Roadies"
 
-    Private Sub btnMenuVisualiza_Caixas_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuVisualiza_Caixas_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuVisualiza_Caixas.ItemClick
         Try
             If Not ValidaEmDigitacao(False) Then
                 txtInputDado.Focus()
@@ -226,7 +226,7 @@ Partial Public Class FRM_Vendas_Entrega
         End Try
     End Sub
 
-    Private Sub btnMenuRepique_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuRepique_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuRepique.ItemClick
         Try
             If ModoContingencia Then
                 MsgBox("Operação não disponível para o modo emergencial!", MsgBoxStyle.Exclamation, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
@@ -252,7 +252,7 @@ Partial Public Class FRM_Vendas_Entrega
         End Try
     End Sub
 
-    Private Sub btnMenuVisualiza_Produtos_Vendidos_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuVisualiza_Produtos_Vendidos_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuVisualiza_Produtos_Vendidos.ItemClick
         Try
             If Not ValidaEmDigitacao(False) Then
                 txtInputDado.Focus()
@@ -266,7 +266,7 @@ Partial Public Class FRM_Vendas_Entrega
         End Try
     End Sub
 
-    Private Sub btnMenuControle_Entregadores_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuControle_Entregadores_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuControle_Entregadores.ItemClick
         Try
             If Not ValidaEmDigitacao(False) Then
                 txtInputDado.Focus()
@@ -295,7 +295,7 @@ Partial Public Class FRM_Vendas_Entrega
 
 #End Region
 
-    Private Sub btnMenuTroco_Extra_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuTroco_Extra_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuTroco_Extra.ItemClick
         Try
 
             ' The order is contingency, then session and order state, then the printer in normal
@@ -335,7 +335,7 @@ Partial Public Class FRM_Vendas_Entrega
         End Try
     End Sub
 
-    Private Sub btnMenuCancela_Todo_Pedido_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuCancela_Todo_Pedido_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuCancela_Todo_Pedido.ItemClick
         Try
             CancelaCompleto()
         Catch ex As Exception
