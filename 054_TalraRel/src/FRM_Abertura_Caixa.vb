@@ -53,7 +53,7 @@ Public Class FRM_Abertura_Caixa
         FrmControle = False
         Try
             If arzClose = True Then
-                If BancoDados.Util.DBUtil.QueryExecuteBD(StringConnL, "DELETE FROM [Abertura Controle]", False, True, False) = True Then
+                If DBUtil.QueryExecuteBD(StringConnL, "DELETE FROM [Abertura Controle]", False, True, False) = True Then
                     FrmControle = True
                     Exit Function
                 Else
@@ -71,7 +71,7 @@ Public Class FRM_Abertura_Caixa
                 MsgBox("O caixa (" & CDbl2(ComCLS.Retorno1).ToString("00") & ") está realizando a abertura, aguarde um momento !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Config.paf_nome)
                 Exit Function
             End If
-            If BancoDados.Util.DBUtil.QueryExecuteBD(StringConnL, "INSERT INTO [Abertura Controle]([Nº Caixa]) VALUES (" & crtNumero(CaixaNumero) & ")", False, True, False) = False Then
+            If DBUtil.QueryExecuteBD(StringConnL, "INSERT INTO [Abertura Controle]([Nº Caixa]) VALUES (" & crtNumero(CaixaNumero) & ")", False, True, False) = False Then
                 FrmControle = False
                 Exit Function
             End If

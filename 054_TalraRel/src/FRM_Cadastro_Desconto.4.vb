@@ -242,7 +242,7 @@ Partial Public Class FRM_Cadastro_Desconto
                 If ValidaCampos2() = False Then Return False
             End If
             ' The delete runs before any insert; if it fails, nothing is inserted.
-            If Not BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, "Execute Produtos_Desconto_Deleta_Registro " & crtNumero(txtCodigo.Text) & ", 0", Config.TemWEB, True, False) Then Return False
+            If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, "Execute Produtos_Desconto_Deleta_Registro " & crtNumero(txtCodigo.Text) & ", 0", Config.TemWEB, True, False) Then Return False
             dt = New DataSet
             ' DISTINCT covers both columns, so one code stored under two names yields two rows.
             ' Only products shown on the menu, sellable and of the current store are taken.
@@ -335,7 +335,7 @@ Partial Public Class FRM_Cadastro_Desconto
                 itemRow = GridView5.FocusedRowHandle
             End If
 
-            If Not BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, sSQL, Config.TemWEB, True, False) Then Return False
+            If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, sSQL, Config.TemWEB, True, False) Then Return False
             If FrmGridLoad3() = False Then Return False
 
             ' An empty grid has no row to refocus, so focus returns to the code entry.

@@ -22,15 +22,15 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
         '
         'txtPlanoContas2
         '
-        Me.txtPlanoContas2.AutoCompletar = TalraRel.Controles.TextoNumerico.SimNao.Nao
+        Me.txtPlanoContas2.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
         Me.txtPlanoContas2.BackColor = System.Drawing.Color.White
-        Me.txtPlanoContas2.CorDeFundo = TalraRel.Controles.TextoNumerico.TipoCorDeFundo.Normal
-        Me.txtPlanoContas2.EnterTab = TalraRel.Controles.TextoNumerico.SimNao.Nao
-        Me.txtPlanoContas2.Foco = TalraRel.Controles.TextoNumerico.TipoGotFocus.TodoTexto
+        Me.txtPlanoContas2.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Normal
+        Me.txtPlanoContas2.EnterTab = Controles.TextoNumerico.SimNao.Nao
+        Me.txtPlanoContas2.Foco = Controles.TextoNumerico.TipoGotFocus.TodoTexto
         Me.txtPlanoContas2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtPlanoContas2.ForeColor = System.Drawing.Color.Navy
-        Me.txtPlanoContas2.Formatacao = TalraRel.Controles.TextoNumerico.TipoFormatacao.SemFormato
-        Me.txtPlanoContas2.FormatacaoTexto = TalraRel.Controles.TextoNumerico.TipoFonteEscolhida.Nao
+        Me.txtPlanoContas2.Formatacao = Controles.TextoNumerico.TipoFormatacao.SemFormato
+        Me.txtPlanoContas2.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Nao
         Me.txtPlanoContas2.Location = New System.Drawing.Point(384, 104)
         Me.txtPlanoContas2.MaxLength = 100
         Me.txtPlanoContas2.MostrarMensagem = True
@@ -55,15 +55,15 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
         '
         'txtPlanoContas1
         '
-        Me.txtPlanoContas1.AutoCompletar = TalraRel.Controles.TextoNumerico.SimNao.Nao
+        Me.txtPlanoContas1.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
         Me.txtPlanoContas1.BackColor = System.Drawing.Color.White
-        Me.txtPlanoContas1.CorDeFundo = TalraRel.Controles.TextoNumerico.TipoCorDeFundo.Normal
-        Me.txtPlanoContas1.EnterTab = TalraRel.Controles.TextoNumerico.SimNao.Nao
-        Me.txtPlanoContas1.Foco = TalraRel.Controles.TextoNumerico.TipoGotFocus.TodoTexto
+        Me.txtPlanoContas1.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Normal
+        Me.txtPlanoContas1.EnterTab = Controles.TextoNumerico.SimNao.Nao
+        Me.txtPlanoContas1.Foco = Controles.TextoNumerico.TipoGotFocus.TodoTexto
         Me.txtPlanoContas1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtPlanoContas1.ForeColor = System.Drawing.Color.Navy
-        Me.txtPlanoContas1.Formatacao = TalraRel.Controles.TextoNumerico.TipoFormatacao.SemFormato
-        Me.txtPlanoContas1.FormatacaoTexto = TalraRel.Controles.TextoNumerico.TipoFonteEscolhida.Nao
+        Me.txtPlanoContas1.Formatacao = Controles.TextoNumerico.TipoFormatacao.SemFormato
+        Me.txtPlanoContas1.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Nao
         Me.txtPlanoContas1.Location = New System.Drawing.Point(16, 104)
         Me.txtPlanoContas1.MaxLength = 100
         Me.txtPlanoContas1.MostrarMensagem = True
@@ -88,15 +88,15 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
         '
         'txtEntrada
         '
-        Me.txtEntrada.AutoCompletar = TalraRel.Controles.TextoNumerico.SimNao.Nao
+        Me.txtEntrada.AutoCompletar = Controles.TextoNumerico.SimNao.Nao
         Me.txtEntrada.BackColor = System.Drawing.Color.White
-        Me.txtEntrada.CorDeFundo = TalraRel.Controles.TextoNumerico.TipoCorDeFundo.Normal
-        Me.txtEntrada.EnterTab = TalraRel.Controles.TextoNumerico.SimNao.Nao
-        Me.txtEntrada.Foco = TalraRel.Controles.TextoNumerico.TipoGotFocus.TodoTexto
+        Me.txtEntrada.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Normal
+        Me.txtEntrada.EnterTab = Controles.TextoNumerico.SimNao.Nao
+        Me.txtEntrada.Foco = Controles.TextoNumerico.TipoGotFocus.TodoTexto
         Me.txtEntrada.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtEntrada.ForeColor = System.Drawing.Color.Navy
-        Me.txtEntrada.Formatacao = TalraRel.Controles.TextoNumerico.TipoFormatacao.DecimalPositivo
-        Me.txtEntrada.FormatacaoTexto = TalraRel.Controles.TextoNumerico.TipoFonteEscolhida.Nao
+        Me.txtEntrada.Formatacao = Controles.TextoNumerico.TipoFormatacao.DecimalPositivo
+        Me.txtEntrada.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Nao
         Me.txtEntrada.Location = New System.Drawing.Point(384, 64)
         Me.txtEntrada.MaxLength = 12
         Me.txtEntrada.MostrarMensagem = True
@@ -700,14 +700,14 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
         '
         'txtBuscaRapida
         '
-        Me.txtBuscaRapida.AutoCompletar = TalraRel.Controles.TextoNumerico.SimNao.Sim
-        Me.txtBuscaRapida.CorDeFundo = TalraRel.Controles.TextoNumerico.TipoCorDeFundo.Normal
-        Me.txtBuscaRapida.EnterTab = TalraRel.Controles.TextoNumerico.SimNao.Sim
-        Me.txtBuscaRapida.Foco = TalraRel.Controles.TextoNumerico.TipoGotFocus.SelecionaTexto
+        Me.txtBuscaRapida.AutoCompletar = Controles.TextoNumerico.SimNao.Sim
+        Me.txtBuscaRapida.CorDeFundo = Controles.TextoNumerico.TipoCorDeFundo.Normal
+        Me.txtBuscaRapida.EnterTab = Controles.TextoNumerico.SimNao.Sim
+        Me.txtBuscaRapida.Foco = Controles.TextoNumerico.TipoGotFocus.SelecionaTexto
         Me.txtBuscaRapida.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtBuscaRapida.ForeColor = System.Drawing.Color.Navy
-        Me.txtBuscaRapida.Formatacao = TalraRel.Controles.TextoNumerico.TipoFormatacao.SemFormato
-        Me.txtBuscaRapida.FormatacaoTexto = TalraRel.Controles.TextoNumerico.TipoFonteEscolhida.Nao
+        Me.txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.SemFormato
+        Me.txtBuscaRapida.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Nao
         Me.txtBuscaRapida.Location = New System.Drawing.Point(16, 17)
         Me.txtBuscaRapida.MaxLength = 50
         Me.txtBuscaRapida.MostrarMensagem = True

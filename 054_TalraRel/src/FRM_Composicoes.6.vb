@@ -107,12 +107,12 @@ Partial Public Class FRM_Composicoes
         Dim pasta As String = "C:\Ms\Misterchefnet\Retaguarda\" & "ComposicaoNaoEncontrada.txt"
 
         Try
-            If Not (File.Exists(pasta)) Then
-                fs = File.CreateText(pasta)
+            If Not (System.IO.File.Exists(pasta)) Then
+                fs = System.IO.File.CreateText(pasta)
                 fs.WriteLine(DateTime.Now)
                 fs.WriteLine("***** PRODUTOS DA COMPOSIÇÃO DO PRODUTO " + Arq + " QUE NÃO ESTÃO CADASTRADOS NA LOJA DESTINO *****")
             Else
-                fs = File.AppendText(pasta)
+                fs = System.IO.File.AppendText(pasta)
                 fs.WriteLine(DateTime.Now)
                 fs.WriteLine("***** PRODUTOS DA COMPOSIÇÃO DO PRODUTO " + Arq + " QUE NÃO ESTÃO CADASTRADOS NA LOJA DESTINO *****")
             End If

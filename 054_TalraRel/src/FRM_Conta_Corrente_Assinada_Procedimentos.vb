@@ -132,7 +132,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
 
                     If ComCLS.ConexaoRemotaPC(InstanciaTeste) Then
 
-                        If LinkedServer.linkedRemotoValida(CStr(BancoDadosTemporario_DADOSLEITOR(0)), Config.ConexaoDados) Then
+                        If ClassesMisterChefNet.BancoDados.Util.LinkedServer.linkedRemotoValida(CStr(BancoDadosTemporario_DADOSLEITOR(0)), Config.ConexaoDados) Then
 
                             ' The connection string is built from the register instance and the
                             ' local login, with pooling turned off.

@@ -218,7 +218,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
             If Permitido = True Then
                 ' Both statements go in one batch; an empty string on one side leaves only the
                 ' other, so a product moved into an empty slot is the only row changed.
-                If Not BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, comando_Origem & comando_destino, Configuracoes.Config.TemWEB, True, False) Then
+                If Not DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, comando_Origem & comando_destino, Configuracoes.Config.TemWEB, True, False) Then
                     MsgBox("Erro ao executar comando no banco de dados, a ordem dos produtos não foi reajustada !", MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
                 End If
             End If
