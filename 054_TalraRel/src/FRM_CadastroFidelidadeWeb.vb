@@ -3,9 +3,10 @@ Imports ClassesMisterChefNet.Configuracoes
 
 ''' <summary>
 ''' Fidelidade Web register of the current store: the offers customers can take for their points
-''' (FidelidadeOferta, read by the sale screens' offer selection; product 0 is an offer taken at
-''' payment) and the balance message (FidelidadeMensagemSaldo). Saving replaces the store's rows,
-''' as the copy to other stores in the product register does, through FidelidadeWeb's inserts.
+''' (FidelidadeOferta, read by the sale screens' offer selection; TipoOferta is
+''' EnumFidelidadeWeb.eTipoOferta, a discount offer has product 0 and is taken at payment) and
+''' the balance message (FidelidadeMensagemSaldo). Saving replaces the store's rows, as the copy
+''' to other stores in the product register does, through FidelidadeWeb's inserts.
 ''' </summary>
 Public Class FRM_CadastroFidelidadeWeb
 
@@ -42,9 +43,36 @@ Public Class FRM_CadastroFidelidadeWeb
         Return CInt(ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja)
     End Function
 
+    ''' <summary>
+    ''' The offers that cannot be saved, one ErroCadastroFidelidadeWeb each: a product offer
+    ''' (eTipoOferta.Produto) names its product, a discount offer (taken at payment) has product 0,
+    ''' and every offer has a description, points and a period that does not end before it starts.
+    ''' </summary>
+    Private Function ValidaOfertas() As List(Of ErroCadastroFidelidadeWeb)
+        Dim erros As New List(Of ErroCadastroFidelidadeWeb)
+        For Each dr As DataRow In Ofertas.Rows
+            If dr.RowState = DataRowState.Deleted Then Continue For
+            Dim oferta As String = "Oferta " & dr("DescricaoOferta").ToString & ": "
+            Dim produto As Decimal = FuncoesDados.ComCLS.C_decCampo(dr("CodigoProduto").ToString)
+            Dim tipo As Integer = FuncoesDados.ComCLS.C_intCampo(dr("TipoOferta").ToString)
+            If Trim(dr("DescricaoOferta").ToString) = "" Then erros.Add(New ErroCadastroFidelidadeWeb With {.CampoErro = gridOfertas, .DescricaoErro = "Descrição da oferta em branco!"})
+            If FuncoesDados.ComCLS.C_intCampo(dr("PontoTroca").ToString) <= 0 Then erros.Add(New ErroCadastroFidelidadeWeb With {.CampoErro = gridOfertas, .DescricaoErro = oferta & "informe os pontos de troca!"})
+            If Not IsDBNull(dr("DataInicioOferta")) AndAlso Not IsDBNull(dr("DataFimOferta")) AndAlso CDate(dr("DataFimOferta")) < CDate(dr("DataInicioOferta")) Then erros.Add(New ErroCadastroFidelidadeWeb With {.CampoErro = gridOfertas, .DescricaoErro = oferta & "o fim da vigência é anterior ao início!"})
+            If tipo = EnumFidelidadeWeb.eTipoOferta.Produto And produto = 0 Then erros.Add(New ErroCadastroFidelidadeWeb With {.CampoErro = gridOfertas, .DescricaoErro = oferta & "informe o produto!"})
+            If tipo = EnumFidelidadeWeb.eTipoOferta.Desconto And produto <> 0 Then erros.Add(New ErroCadastroFidelidadeWeb With {.CampoErro = gridOfertas, .DescricaoErro = oferta & "oferta de desconto não tem produto!"})
+        Next
+        Return erros
+    End Function
+
     Private Sub btnGravar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGravar.Click
         Try
             gridOfertas.EndEdit()
+            Dim erros As List(Of ErroCadastroFidelidadeWeb) = ValidaOfertas()
+            If erros.Count > 0 Then
+                MsgBox(String.Join(vbCrLf, erros.Select(Function(erro) erro.DescricaoErro)), MsgBoxStyle.Exclamation, Config.paf_nome)
+                erros(0).CampoErro.Focus()
+                Exit Sub
+            End If
             Using cn As New SqlConnection(Config.ConexaoDados)
                 cn.Open()
                 For Each tabela As String In New String() {"FidelidadeOferta", "FidelidadeMensagemSaldo"}
