@@ -623,7 +623,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
 
             ' The command text is written before the grid is loaded, so it is on file even when
             ' the load fails.
-            UsarCLS.GravaArquivoTexto("C:\Ms\SelleRioNet\Comando.txt", Comando)
+            GravaArquivoTexto("C:\Ms\SelleRioNet\Comando.txt", Comando)
             ' On a load failure the function returns False. The Finally block still hides the
             ' progress bar and restores the cursor.
             If Not CarregaGridTotalLocal(ConexaoFuncoesDados, Me.GridControl2, Comando, UsarCLS.TemWEB) Then

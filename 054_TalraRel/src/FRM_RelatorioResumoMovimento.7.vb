@@ -176,7 +176,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             TituloRelatorio = "Resumo de Movimento"
             arzDataUmRelatorio = txtDataInicio.Text
             arzDataDoisRelatorio = txtDataFim.Text
-            AddHandler Link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
+            AddHandler Link.CreatePageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim pfHeaderArea As PageFooterArea = New PageFooterArea()
             pfHeaderArea.Content.Add("Página {0} of {1}")
             pfHeaderArea.LineAlignment = BrickAlignment.Near

@@ -186,7 +186,7 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
 
 
             ' The query text is written to this file before it runs.
-            UsarCLS.GravaArquivoTexto("C:\Ms\Misterchefnet\Comando.txt", Sql)
+            GravaArquivoTexto("C:\Ms\Misterchefnet\Comando.txt", Sql)
 
             If CarregaGridTotalLocal(UsarCLS.ConexaoDados, GridControl2, Sql, UsarCLS.TemWEB) = False Then
                 MontaMsgBox("Erro ao carregar grade !", 2, UsarCLS.paf_nome)
@@ -399,7 +399,7 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
 
             Sql = Sql + "	P.Loja "
 
-            UsarCLS.GravaArquivoTexto("C:\Ms\Misterchefnet\Comando.txt", Sql)
+            GravaArquivoTexto("C:\Ms\Misterchefnet\Comando.txt", Sql)
 
             If CarregaGridTotalLocal(UsarCLS.ConexaoDados, GridControl1, Sql, UsarCLS.TemWEB) = False Then
                 CarregaProdutos = False
@@ -455,7 +455,7 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
             arzDataDoisRelatorio = txtDataFim.Text
 
             ' The link is new on every print, so the handler is never attached twice.
-            AddHandler printableLink.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
+            AddHandler printableLink.CreatePageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim pageFooterArea1 As DevExpress.XtraPrinting.PageFooterArea
             pageFooterArea1 = New DevExpress.XtraPrinting.PageFooterArea()
@@ -505,7 +505,7 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
             arzDataUmRelatorio = txtDataInicio.Text
             arzDataDoisRelatorio = txtDataFim.Text
 
-            AddHandler printableLink.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
+            AddHandler printableLink.CreatePageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim pageFooterArea1 As DevExpress.XtraPrinting.PageFooterArea
             pageFooterArea1 = New DevExpress.XtraPrinting.PageFooterArea()

@@ -65,7 +65,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
                 ' Grupo starts as Nothing, which VB compares equal to an empty string. A first row
                 ' with a blank group therefore prints no group header.
                 If Grupo <> GridView2.GetRowCellDisplayText(I, "Grupo") Then
-                    Detalhes = Detalhes & UsarCLS.Expandido & UsarCLS.Formata_Texto_Fixo("G:" & GridView2.GetRowCellDisplayText(I, "Grupo"), 20, 1) & UsarCLS.PulaLinhaImpressao
+                    Detalhes = Detalhes & UsarCLS.Expandido & Formata_Texto_Fixo("G:" & GridView2.GetRowCellDisplayText(I, "Grupo"), 20, 1) & UsarCLS.PulaLinhaImpressao
                     Detalhes = Detalhes & UsarCLS.Normal & "========================================" & UsarCLS.PulaLinhaImpressao
                     Grupo = GridView2.GetRowCellDisplayText(I, "Grupo")
                     qtdegrupo = 0
@@ -76,7 +76,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
                 ' quebragrupo forces a subgroup header when the group changes, even if the new
                 ' group's first subgroup has the same name as the previous one.
                 If SubGrupo <> GridView2.GetRowCellDisplayText(I, "Subgrupo") Or quebragrupo Then
-                    Detalhes = Detalhes & UsarCLS.Expandido & UsarCLS.Formata_Texto_Fixo("  S:" & GridView2.GetRowCellDisplayText(I, "Subgrupo"), 20, 1) & UsarCLS.PulaLinhaImpressao
+                    Detalhes = Detalhes & UsarCLS.Expandido & Formata_Texto_Fixo("  S:" & GridView2.GetRowCellDisplayText(I, "Subgrupo"), 20, 1) & UsarCLS.PulaLinhaImpressao
                     Detalhes = Detalhes & UsarCLS.Normal & "========================================" & UsarCLS.PulaLinhaImpressao
                     Detalhes = Detalhes & UsarCLS.Normal & "Cod. Produto          Qtde         Valor" & UsarCLS.PulaLinhaImpressao
                     Detalhes = Detalhes & UsarCLS.Normal & "========================================" & UsarCLS.PulaLinhaImpressao
@@ -98,9 +98,9 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
 
                 ' Field widths 4+1+10+2+9+1+2+2+9 add up to 40, the same width as the separator
                 ' lines and the column header.
-                Detalhes = Detalhes & UsarCLS.Normal & UsarCLS.Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Código Produto"), 4, 1) & " " & UsarCLS.Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Nome Produto"), 10, 1)
-                Detalhes = Detalhes & "  " & UsarCLS.Formata_Texto_Fixo(quantidade, 9, 3) & " " & UsarCLS.Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Unidade"), 2, 1)
-                Detalhes = Detalhes & "  " & UsarCLS.Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Valor"), 9, 3) & UsarCLS.PulaLinhaImpressao
+                Detalhes = Detalhes & UsarCLS.Normal & Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Código Produto"), 4, 1) & " " & Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Nome Produto"), 10, 1)
+                Detalhes = Detalhes & "  " & Formata_Texto_Fixo(quantidade, 9, 3) & " " & Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Unidade"), 2, 1)
+                Detalhes = Detalhes & "  " & Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Valor"), 9, 3) & UsarCLS.PulaLinhaImpressao
 
                 qtdesubgrupo = CDblMister(qtdesubgrupo) + CDblMister(GridView2.GetRowCellDisplayText(I, "Quantidade"))
                 qtdegrupo = CDblMister(qtdegrupo) + CDblMister(GridView2.GetRowCellDisplayText(I, "Quantidade"))
@@ -119,7 +119,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
                         Else
                             qtdesubgrupo = FormataDecimal(qtdesubgrupo, 3)
                         End If
-                        Detalhes = Detalhes & UsarCLS.Normal & "    TT SUBGRUPO: " & UsarCLS.Formata_Texto_Fixo(qtdesubgrupo, 9, 3) & "     " & UsarCLS.Formata_Texto_Fixo(FormataPreco(valorsubgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
+                        Detalhes = Detalhes & UsarCLS.Normal & "    TT SUBGRUPO: " & Formata_Texto_Fixo(qtdesubgrupo, 9, 3) & "     " & Formata_Texto_Fixo(FormataPreco(valorsubgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
                         Detalhes = Detalhes & UsarCLS.Normal & " " & UsarCLS.PulaLinhaImpressao
 
                     End If
@@ -134,7 +134,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
                         Else
                             qtdegrupo = FormataDecimal(qtdegrupo, 3)
                         End If
-                        Detalhes = Detalhes & UsarCLS.Normal & "TOTAL GRUPO:     " & UsarCLS.Formata_Texto_Fixo(qtdegrupo, 9, 3) & "     " & UsarCLS.Formata_Texto_Fixo(FormataPreco(valorgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
+                        Detalhes = Detalhes & UsarCLS.Normal & "TOTAL GRUPO:     " & Formata_Texto_Fixo(qtdegrupo, 9, 3) & "     " & Formata_Texto_Fixo(FormataPreco(valorgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
                         Detalhes = Detalhes & UsarCLS.Normal & " " & UsarCLS.PulaLinhaImpressao
                     End If
 
@@ -148,7 +148,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
                         qtdesubgrupo = FormataDecimal(qtdesubgrupo, 3)
                     End If
 
-                    Detalhes = Detalhes & UsarCLS.Normal & "    TT SUBGRUPO: " & UsarCLS.Formata_Texto_Fixo(qtdesubgrupo, 9, 3) & "     " & UsarCLS.Formata_Texto_Fixo(FormataPreco(valorsubgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
+                    Detalhes = Detalhes & UsarCLS.Normal & "    TT SUBGRUPO: " & Formata_Texto_Fixo(qtdesubgrupo, 9, 3) & "     " & Formata_Texto_Fixo(FormataPreco(valorsubgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
                     Detalhes = Detalhes & UsarCLS.Normal & " " & UsarCLS.PulaLinhaImpressao
 
                     'Imprime o Total do Grupo
@@ -159,7 +159,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
                     Else
                         qtdegrupo = FormataDecimal(qtdegrupo, 3)
                     End If
-                    Detalhes = Detalhes & UsarCLS.Normal & "TOTAL GRUPO:     " & UsarCLS.Formata_Texto_Fixo(qtdegrupo, 9, 3) & "     " & UsarCLS.Formata_Texto_Fixo(FormataPreco(valorgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
+                    Detalhes = Detalhes & UsarCLS.Normal & "TOTAL GRUPO:     " & Formata_Texto_Fixo(qtdegrupo, 9, 3) & "     " & Formata_Texto_Fixo(FormataPreco(valorgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
                     Detalhes = Detalhes & UsarCLS.Normal & " " & UsarCLS.PulaLinhaImpressao
 
 
@@ -206,7 +206,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
 
             ' The file name is the computer name followed by the number returned by
             ' ControleImpressaoRetornaNumero.
-            If Not UsarCLS.GravaArquivoTexto(caminho, Cabecalho & Detalhes & Rodape) Then
+            If Not GravaArquivoTexto(caminho, Cabecalho & Detalhes & Rodape) Then
                 Call MontaMsgBox("Erro ao tentar imprimir no computador: " & Destino & Chr(13) & MENSAGEM_ERRO, 3, UsarCLS.paf_nome)
                 Exit Function
             End If

@@ -155,7 +155,7 @@ Public Class Frm_Checagem_ECF
                             UsarTEF.CaminhoTEF("GPDiscado")
                             Dim arzTEFGP As String
                             arzTEFGP = UsarTEF.CaminhoAplicativo_TEF + "\" + UsarTEF.Aplicativo_TEF
-                            If File.Exists(UsarTEF.CaminhoAplicativo_TEF + UsarTEF.Aplicativo_TEF) Then
+                            If System.IO.File.Exists(UsarTEF.CaminhoAplicativo_TEF + UsarTEF.Aplicativo_TEF) Then
                                 If Not UsarTEF.Verifica_Pendencias("GPDiscado") Then
                                     ' Both of these answers leave through Exit Sub, so ECF_OK and
                                     ' ecf_TerminouChecagem stay as they are and Finally closes the
@@ -183,7 +183,7 @@ Public Class Frm_Checagem_ECF
                             '1.2 - Pendência Hipercard
                             '--------------------------------------------
                             UsarTEF.CaminhoTEF("Hipercard")
-                            If File.Exists(UsarTEF.CaminhoAplicativo_TEF + "\" + UsarTEF.Aplicativo_TEF) Then
+                            If System.IO.File.Exists(UsarTEF.CaminhoAplicativo_TEF + "\" + UsarTEF.Aplicativo_TEF) Then
                                 If Not UsarTEF.Verifica_Pendencias("Hipercard") Then
                                     If UsarTEF.Resposta_Negativa_TEF = "ENCERRA APLICATIVO" Then
                                         MsgBox("O aplicativo será encerrado, ative o gerenciador padrão e tente novamente !", MsgBoxStyle.Information, "TEF")
@@ -553,16 +553,16 @@ ProblemaECF:
     ''' </summary>
     Private Sub BackupConfigECF()
         Try
-            If File.Exists("c:\ms\dravedex\PDV\ECF.ini") And File.Exists("c:\ms\dravedex\PDV\ECF.~ni") Then
-                File.Delete("c:\ms\dravedex\PDV\ECF.~ni")
+            If System.IO.File.Exists("c:\ms\dravedex\PDV\ECF.ini") And System.IO.File.Exists("c:\ms\dravedex\PDV\ECF.~ni") Then
+                System.IO.File.Delete("c:\ms\dravedex\PDV\ECF.~ni")
             End If
             If System.IO.File.Exists("c:\ms\dravedex\PDV\ECF.ini") Then
                 Rename("c:\ms\dravedex\PDV\ECF.ini", "c:\ms\dravedex\PDV\ECF.~ni")
             End If
             ' After the rename, ECF.ini should no longer exist. This removes it if it is still
             ' there.
-            If File.Exists("c:\ms\dravedex\PDV\ECF.ini") Then
-                File.Delete("c:\ms\dravedex\PDV\ECF.ini")
+            If System.IO.File.Exists("c:\ms\dravedex\PDV\ECF.ini") Then
+                System.IO.File.Delete("c:\ms\dravedex\PDV\ECF.ini")
             End If
         Catch ex As Exception
             ' Errors are only shown to the user and do not stop the check.

@@ -258,7 +258,7 @@ Public Class FRM_Observacao_Produto
     Private Function ProcuraObservacao(ByRef Codigo As String) As String
         ProcuraObservacao = ""
         Try
-            If UsarCLS.ProcuraCampos1("Observação", UsarCLS.ConexaoDados, "Execute Observacoes_Filtra_Grade_Numerico 'Código Observação'," & UsarCLS.Formata_Texto_Dados(Codigo), False) = False Then
+            If UsarCLS.ProcuraCampos1("Observação", UsarCLS.ConexaoDados, "Execute Observacoes_Filtra_Grade_Numerico 'Código Observação'," & Formata_Texto_Dados(Codigo), False) = False Then
                 GoTo Sair
             End If
             ProcuraObservacao = UsarCLS.Retorno1

@@ -358,7 +358,7 @@ Partial Public Class FRM_Relatorio_Movimento_Cofre
 
             link.Component = Me.gcCampo
 
-            AddHandler link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
+            AddHandler link.CreatePageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim CreateFooterArea As New PageFooterArea()
             CreateFooterArea.Content.Add("Página {0} of {1}")
@@ -411,11 +411,11 @@ Partial Public Class FRM_Relatorio_Movimento_Cofre
 
             If Licenca_Multilojas = False Then
 
-                TituloRelatorio = UsarCLS.crtTextoFixo(Relatorio, 66, 3)
+                TituloRelatorio = crtTextoFixo(Relatorio, 66, 3)
 
             Else
 
-                TituloRelatorio = UsarCLS.crtTextoFixo(Relatorio & " - Loja:" & UsarCLS.ConfigLoja, 66, 3)
+                TituloRelatorio = crtTextoFixo(Relatorio & " - Loja:" & UsarCLS.ConfigLoja, 66, 3)
 
             End If
 

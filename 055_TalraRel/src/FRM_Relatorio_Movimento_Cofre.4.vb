@@ -316,7 +316,7 @@ Partial Public Class FRM_Relatorio_Movimento_Cofre
                 If Not IsDBNull(_Datasetreturno1.Tables(0).Rows(Ia).Item("Nome Caixa")) And Not IsDBNull(_Datasetreturno1.Tables(0).Rows(Ia).Item("Numero Caixa")) And Not IsDBNull(_Datasetreturno1.Tables(0).Rows(Ia).Item("Data Caixa")) Then
                     ' Each entry starts with a line break, so a non-empty list begins with an
                     ' empty line.
-                    FuncoesDados.UsarCLS.Retorno1 &= vbCrLf & FuncoesDados.UsarCLS.crtNumeroFixo(_Datasetreturno1.Tables(0).Rows(Ia).Item("Numero Caixa"), 2, 0)
+                    FuncoesDados.UsarCLS.Retorno1 &= vbCrLf & crtNumeroFixo(_Datasetreturno1.Tables(0).Rows(Ia).Item("Numero Caixa"), 2, 0)
                     FuncoesDados.UsarCLS.Retorno1 += " - " & _Datasetreturno1.Tables(0).Rows(Ia).Item("Nome Caixa")
                     FuncoesDados.UsarCLS.Retorno1 &= " (" & FuncoesDados.CDate2(_Datasetreturno1.Tables(0).Rows(Ia).Item("Data Caixa")) & ")"
                 End If

@@ -267,7 +267,7 @@ Public Class FRM_RelatoriodeErros
 
             Dim newHeaderArea As DevExpress.XtraPrinting.BrickGraphics
 
-            AddHandler pcl.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
+            AddHandler pcl.CreatePageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim myFooterArea As DevExpress.XtraPrinting.PageFooterArea
             myFooterArea = New DevExpress.XtraPrinting.PageFooterArea()
