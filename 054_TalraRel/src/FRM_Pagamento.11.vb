@@ -471,7 +471,7 @@ reInicia:
             ' check.
             If ComCLS.FrmVenda <> "Entrega" AndAlso Config.ConfiguracaoTefDll.NomeTef.ToUpper <> "OUTROS" Then
                 'verifica se há pendencias...
-                DTPendencias = ComCLS.GetDataTable(Config.ConexaoDados, "[PagamentoTefDll_Seleciona] " & banco(GuidVendaGravar.ToString, 0, False), True)
+                DTPendencias = ComCLS.GetDataTable(Config.ConexaoDados, "[PagamentoTefDll_Seleciona] " & Util.Texto.banco(GuidVendaGravar.ToString, 0, False), True)
                 If DTPendencias.Rows.Count > 0 Then
                     ' Button2 makes "No" the default, so a stray Enter keeps the screen open.
                     If System.Windows.Forms.MessageBox.Show(Me, "Existem transações em TEF não concluídas, " &
@@ -497,7 +497,7 @@ reInicia:
                     End If
 
                     'apaga quaisquer transacoes TEF feitas para esta venda.
-                    DBUtil.QueryExecuteBD(Config.ConexaoDados, String.Format("[PagamentoTefDll_DeleteExcetoComanda] {0} ", banco(GuidVendaGravar.ToString, 0, False)), Config.TemWEB, True, False)
+                    DBUtil.QueryExecuteBD(Config.ConexaoDados, String.Format("[PagamentoTefDll_DeleteExcetoComanda] {0} ", Util.Texto.banco(GuidVendaGravar.ToString, 0, False)), Config.TemWEB, True, False)
                 End If
             End If
 

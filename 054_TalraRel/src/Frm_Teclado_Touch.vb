@@ -258,7 +258,7 @@ Public Class Frm_Teclado_Touch
             If codigo = "" Then Exit Function
 
             If ComCLS.CampoOptional(ClassesDraveDex.Configuracoes.Config.ConexaoDados, _
-                                    "Execute Funcionario_Seleciona_Nome " & banco(codigo, False) & "," & banco(ClassesDraveDex.ClasseFuncoesGerais.ConfigLoja, False), _
+                                    "Execute Funcionario_Seleciona_Nome " & Util.Numero.banco(codigo, False) & "," & Util.Numero.banco(ClassesDraveDex.ClasseFuncoesGerais.ConfigLoja, False), _
                                     False, False, "Nome Funcionário") Then
                 Return ComCLS.Retorno1
             Else
@@ -280,7 +280,7 @@ Public Class Frm_Teclado_Touch
             If numero = "" Then Exit Function
 
             If ComCLS.CampoOptional(ClassesDraveDex.Configuracoes.Config.ConexaoDados, _
-                                    "SELECT [Nº Cupom Entrega] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & banco(numero, False), _
+                                    "SELECT [Nº Cupom Entrega] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Util.Numero.banco(numero, False), _
                                     False, False, "Nº Cupom Entrega") Then
                 Return ComCLS.Retorno1
             Else
