@@ -303,6 +303,40 @@ Partial Public Class ClasseFuncoesGerais
         End Try
     End Function
 
+    ''' <summary>
+    ''' The FREE PASS of a paid card (Config_Cartao_Imprimi_Free_Pass): the card, the time and the
+    ''' pass keyword of the configuration, printed on PTProducao, or left for the ECF in
+    ''' TextoCaixaECF where the terminal prints there, as imprimeComprovante does.
+    ''' </summary>
+    Public Function PassImprimeFREE(ByVal Conn As String, ByVal PTProducao As String, ByVal ArqIni As String, ByVal Mesa As String,
+                                    ByVal ModeloECF As String, ByVal Terminal As String) As Boolean
+        Dim strTextoImpressao As String
+        Try
+            TextoCaixaECF = ""
+            Call CarregaFonteImpressao(Conn, PTProducao, ArqIni, Terminal)
+
+            strTextoImpressao = Normal & "========================================" & PulaLinhaImpressao
+            strTextoImpressao = strTextoImpressao & Expandido & "     FREE PASS" & PulaLinhaImpressao
+            strTextoImpressao = strTextoImpressao & Normal & "========================================" & PulaLinhaImpressao
+            strTextoImpressao = strTextoImpressao & Normal & "Cartao: " & Mesa & PulaLinhaImpressao
+            strTextoImpressao = strTextoImpressao & Normal & "Data " & Date.Now.ToString("dd/MM/yyyy HH:mm:ss") & PulaLinhaImpressao
+            If Configuracoes.Config.Config_Cartao_Palavra_Chave_Free_Pass <> "" Then
+                strTextoImpressao = strTextoImpressao & Normal & Configuracoes.Config.Config_Cartao_Palavra_Chave_Free_Pass & PulaLinhaImpressao
+            End If
+            strTextoImpressao = strTextoImpressao & Normal & "========================================" & PulaLinhaImpressao
+
+            If VerificaImprimirECF(False) Then
+                TextoCaixaECF = ExpandidoECF(ModeloECF, strTextoImpressao, Expandido, Normal, ArqIni, Terminal)
+                Return True
+            End If
+
+            Return CriarArquivoImpressao(Conn, PTProducao, strTextoImpressao, ArqIni, Terminal, False)
+        Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
+        End Try
+    End Function
+
     Public Function ComprovanteTEFNaoFiscalImprime(ByVal strConn As String, ByVal PontoProducao As String, ByVal ArquivoINI As String, ByVal comprovanteTEF As ResultadoTransacaoTEF, Optional ByVal numeroNota As Integer = Nothing, Optional ByVal serieNota As String = "", Optional ByVal qtdeVias As Integer = 1, Optional ByVal cancelamento As Boolean = Nothing) As Boolean
         Dim strTextoImpressao As String
         Dim strVersao As String
