@@ -30,7 +30,7 @@ Partial Public Class FRM_Vendas_Entrega
             Dim upd As String = _
             "UPDATE [Invetario_SPED_Auxiliar] SET [Data_Referencia] = " + Converters.C_dateCampo(data) + ",  [Status] = " + status.ToString + _
     " WHERE [Data_Referencia] = " + Converters.C_dateCampo(data)
-            If BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, upd) = False Then
+            If DBUtil.QueryExecuteBD(Config.ConexaoDados, upd) = False Then
                 AlteraStatusInventarioSPED = False
             End If
         Catch ex As Exception
@@ -49,7 +49,7 @@ Partial Public Class FRM_Vendas_Entrega
             executa = executa + FuncoesDados.C_dateCampo(data_ref) + ", "
             executa = executa + FuncoesDados.C_strCampo(continua) + ", "
             executa = executa + Config.CaixaNumero
-            If BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, executa) = True Then
+            If DBUtil.QueryExecuteBD(Config.ConexaoDados, executa) = True Then
                 RealizaInventarioSPED = True
             Else
                 RealizaInventarioSPED = False

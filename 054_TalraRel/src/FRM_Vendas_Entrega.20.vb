@@ -1309,7 +1309,7 @@ Partial Public Class FRM_Vendas_Entrega
                 guidVendaGravar = _GuidVendaGravar.ToString()
                 Dim sqlUpdate As String
                 sqlUpdate = String.Format("UPDATE [Movimentação] SET [GuidVenda] = '{0}' WHERE [Mesa] = {1} AND [Nº Cupom Entrega] = {2}", guidVendaGravar, Converters.C_numCampo(itemNumero), Converters.C_numCampo(txtPedido.Tag))
-                BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, sqlUpdate, Configuracoes.Config.TemWEB, True, False)
+                DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, sqlUpdate, Configuracoes.Config.TemWEB, True, False)
 
             End If
 
@@ -1485,7 +1485,7 @@ Partial Public Class FRM_Vendas_Entrega
                 If Configuracoes.Config.Config_Entrega_Central_de_Entrega_Habilitado Then
                     ' With the delivery central enabled, only captured and closed rows of this
                     ' order are flagged as having their payment changed.
-                    If Not BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, "UPDATE [Movimentação] SET [PagamentoAlteradoCentralEntrega] = 1 WHERE [Nº Cupom Entrega] = " & Converters.C_numCampo(txtPedido.Tag, False) & " AND [Capturado] = 1 AND [Encerrado] = 1", False, True, False) Then
+                    If Not DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, "UPDATE [Movimentação] SET [PagamentoAlteradoCentralEntrega] = 1 WHERE [Nº Cupom Entrega] = " & Converters.C_numCampo(txtPedido.Tag, False) & " AND [Capturado] = 1 AND [Encerrado] = 1", False, True, False) Then
                         Return False
                     End If
                 End If
@@ -1599,7 +1599,7 @@ Partial Public Class FRM_Vendas_Entrega
                         dtSqlGravaBancoGECF_GECF_CD = dtSqlGravaBancoGECF_GECF_CD & " UPDATE [Movimentação]                     " & vbCrLf &
                               "    SET [COO] = -1"
                         dtSqlGravaBancoGECF_GECF_CD = dtSqlGravaBancoGECF_GECF_CD & " WHERE  [Mesa] = " & Converters.C_numCampo(itemNumero)
-                        BancoDados.Util.DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, dtSqlGravaBancoGECF_GECF_CD, False, True, False)
+                        DBUtil.QueryExecuteBD(Configuracoes.Config.ConexaoDados, dtSqlGravaBancoGECF_GECF_CD, False, True, False)
                     End If
 
                 End If
