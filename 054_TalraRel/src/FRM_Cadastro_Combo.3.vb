@@ -126,6 +126,48 @@ Partial Public Class FRM_Cadastro_Combo
     End Sub
 
 #Region " Grid "
+    Private Sub GridView2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridView2.KeyDown
+        Try
+            ' Enter loads the focused combo and moves to its description.
+            If Not VariavelGravacao And e.KeyCode = Keys.Enter Then
+                SelecionaLinhaGrid()
+                txtDescricao.Focus()
+                e.Handled = False
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub GridView2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridView2.KeyUp
+        Try
+            ' Moving through the list loads each combo it stops on.
+            If Not VariavelGravacao And (e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown Or e.KeyCode = Keys.Up Or e.KeyCode = Keys.PageUp) Then
+                SelecionaLinhaGrid()
+                e.Handled = False
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub cBoxPesquisa_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cBoxPesquisa.SelectedIndexChanged
+        Try
+            ' A new criterion starts with an empty search text.
+            txtBuscaRapida.Text = ""
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub txtQtdItens_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtQtdItens.KeyDown
+        Try
+            ' Enter on the item count keeps the subgroup in the combo, as the subgroup save button does.
+            If e.KeyCode = Keys.Enter Then
+                BotaoGravarSubGrupo()
+                e.Handled = False
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
     Private Sub GridControl2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridControl2.Click
         Try
             If VariavelGravacao = False Then

@@ -353,4 +353,12 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
         txtCstCOFINS_KeyDown(sender, CType(e, KeyEventArgs))
     End Sub
 
+    Private Sub UcDadosFiscais1_txtCstPIS_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles UcDadosFiscais1.txtCstPIS_KeyDown
+        txtCstPIS_KeyDown(sender, CType(e, KeyEventArgs))
+    End Sub
+
+    Private Sub UcDadosFiscais1_txtNCM_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles UcDadosFiscais1.txtNCM_KeyDown
+        txtNCM_KeyDown(sender, CType(e, KeyEventArgs))
+    End Sub
+
 End Class
