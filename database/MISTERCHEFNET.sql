@@ -180,6 +180,22 @@ CREATE TABLE [Adicional] (
 [Codigo Composto] int NULL
 )
 GO
+CREATE TABLE [Ajuste Não Exibir no Cardápio] (
+[Data Hora] datetime NULL,
+[Código Produto] float NULL,
+[Loja] int NULL,
+[Não exibir no cardápio] bit NULL,
+[Atualização não Exibir no Cardápio] bit NULL
+)
+GO
+CREATE TABLE [Ajuste Preço] (
+[Data Hora] datetime NULL,
+[Código Produto] float NULL,
+[Loja] int NULL,
+[Preço Venda] decimal(18,4) NULL,
+[Novo Preço] decimal(18,4) NULL
+)
+GO
 CREATE TABLE [ALIQUOTA] (
 [NU_TAXA] decimal(18,4) NULL,
 [NM_ALIQUOTA] decimal(18,4) NULL,

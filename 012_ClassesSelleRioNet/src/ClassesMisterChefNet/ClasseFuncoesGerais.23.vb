@@ -159,6 +159,73 @@ Partial Public Class ClasseFuncoesGerais
         End Try
     End Function
 
+    ''' <summary>
+    ''' Whether a card's bill may close (the card screens' rule): one with movement always may. One
+    ''' without may when it was registered at the entrance and minimum consumption is charged, or
+    ''' when, with the free pass on, the operator asks for the pass and holds the right "RECEBER
+    ''' CARTAO ZERADO". Every refusal shows its message here.
+    ''' </summary>
+    Public Function PermiteFecharContaSemMovimentacao(ByVal CadastroPortaria As Boolean, ByVal Mesa As String) As Boolean
+        Try
+            If Util.Conversoes.Converters.C_dblCampo(ValidaContadorMaximo(Config.ConexaoDados, Mesa)) <> 0 Then Return True
+
+            If CadastroPortaria And Config.Config_Cartao_Cobrar_Consumacao Then Return True
+
+            If Config.Config_Cartao_Imprimi_Free_Pass Then
+                If MsgBox(FrmVenda & " sem movimentação, deseja imprimir FREE PASS ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Config.paf_nome) <> MsgBoxResult.Yes Then Return False
+                Return acessoConfirma("RECEBER CARTAO ZERADO", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, True)
+            End If
+
+            MsgBox(FrmVenda & " sem movimentação !", MsgBoxStyle.Exclamation, Config.paf_nome)
+        Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
+        End Try
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' The history row of a scheduled price change, written before the product's price takes it:
+    ''' the time of the run, the product and store, the price before and the new one.
+    ''' </summary>
+    Public Function AjustePrecoInsert(ByVal StringConn As String, ByVal DataHora As Date, ByVal CodigoProduto As String, ByVal Loja As String,
+                                      ByVal PrecoVenda As String, ByVal NovoPreco As String, ByVal TemWEB As Boolean) As Boolean
+        Return AjusteHistoricoInsert(StringConn, "INSERT INTO [Ajuste Preço] ([Data Hora], [Código Produto], [Loja], [Preço Venda], [Novo Preço]) VALUES (@DataHora, @Produto, @Loja, @Anterior, @Novo)",
+                                     DataHora, CodigoProduto, Loja, Util.Conversoes.Converters.C_decCampo(PrecoVenda), Util.Conversoes.Converters.C_decCampo(NovoPreco))
+    End Function
+
+    ''' <summary>
+    ''' The history row of a scheduled change of the "não exibir no cardápio" flag, as
+    ''' AjustePrecoInsert writes for a price.
+    ''' </summary>
+    Public Function AjusteNaoExibirnocardapioInsert(ByVal StringConn As String, ByVal DataHora As Date, ByVal CodigoProduto As String, ByVal Loja As String,
+                                                    ByVal NaoExibir As String, ByVal NovoNaoExibir As String, ByVal TemWEB As Boolean) As Boolean
+        Return AjusteHistoricoInsert(StringConn, "INSERT INTO [Ajuste Não Exibir no Cardápio] ([Data Hora], [Código Produto], [Loja], [Não exibir no cardápio], [Atualização não Exibir no Cardápio]) VALUES (@DataHora, @Produto, @Loja, @Anterior, @Novo)",
+                                     DataHora, CodigoProduto, Loja, CBool2(NaoExibir), CBool2(NovoNaoExibir))
+    End Function
+
+    ' The history rows go to the central base (TemWEB's web service takes no parameters).
+    Private Function AjusteHistoricoInsert(ByVal StringConn As String, ByVal Comando As String, ByVal DataHora As Date, ByVal CodigoProduto As String,
+                                           ByVal Loja As String, ByVal Anterior As Object, ByVal Novo As Object) As Boolean
+        Try
+            Using cn As New System.Data.SqlClient.SqlConnection(StringConn)
+                Dim cmd As New System.Data.SqlClient.SqlCommand(Comando, cn)
+                cmd.Parameters.AddWithValue("@DataHora", DataHora)
+                cmd.Parameters.AddWithValue("@Produto", Util.Conversoes.Converters.C_dblCampo(CodigoProduto))
+                cmd.Parameters.AddWithValue("@Loja", CInt(Util.Conversoes.Converters.C_dblCampo(Loja)))
+                cmd.Parameters.AddWithValue("@Anterior", Anterior)
+                cmd.Parameters.AddWithValue("@Novo", Novo)
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+            Return True
+        Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
+        End Try
+        Return False
+    End Function
+
     Public Function ValidaContadorMaximo(ByVal StringConnR As String, ByVal arzMesa As String) As String
         ValidaContadorMaximo = Nullo
         Try
