@@ -213,7 +213,7 @@ Partial Public Class FRM_Pagamento
                     ' approval sets the flags that PagamentoDefine receives.
                     If C_dblCampo(txtCartao.Text) <> 0 And TipoOperacaoTEF = "CARTAO" And ComCLS.UsandoECF = True And Licenca_TEF And TipoTEF <> "" Then
                         If ECF_OK = True Then
-                            If PagamentoTEF(CartoesCredito(0).Credito, TipoTEF, TipoOperacaoTEF, txtCartao.Text, Me, lblAprovacaoTEF, txtCartao, txtTotal.Text, ComCLS.ConfigEstado) = True Then
+                            If PagamentoTEF(CreditoPrimeiroCartao(), TipoTEF, TipoOperacaoTEF, txtCartao.Text, Me, lblAprovacaoTEF, txtCartao, txtTotal.Text, ComCLS.ConfigEstado) = True Then
                                 EncerrouECFOK = True
                                 ImprimeuCupom = True
                             Else
@@ -223,7 +223,7 @@ Partial Public Class FRM_Pagamento
                             ' When the transaction came back as a cheque, the amount moves from
                             ' the card field to the cheque field. When no installments exist, a
                             ' single installment dated today is created.
-                            If CartoesCredito(0).Credito = "CHEQUE" Then
+                            If CreditoPrimeiroCartao() = "CHEQUE" Then
                                 txtCheque.Text = FormataPreco(C_dblCampo(txtCheque.Text) + C_dblCampo(txtCartao.Text))
                                 EmBranco(txtCartao)
                                 If C_dblCampo(ChequeParcelaQTDE) = 0 Then
@@ -258,9 +258,9 @@ Partial Public Class FRM_Pagamento
 
                         If UsarECF.ImprimeTEFADMECF(ComCLS.Config_Perifericos_Modelo_ECF, Doc_TEF, UsarTEF.Config_Vias_TEF, ComCLS.CaixaNumero, ComCLS.comTempECF, ComCLS.ConexaoDadosLocal, ComCLS.Config_Perifericos_Serie_ECF, ComCLS.Config_Data_Movimento_ECF, ComCLS.ConfigLoja, ComCLS.Config_Perifericos_Numero_ECF) = True Then
                             Sleep(500)
-                            UsarTEF.Confirma_TEF(False, TipoTEF, CartoesCredito(0).Credito, NSU)
+                            UsarTEF.Confirma_TEF(False, TipoTEF, CreditoPrimeiroCartao(), NSU)
                         Else
-                            UsarTEF.Nao_Confirma_TEF(TipoTEF, CartoesCredito(0).Credito, NSU)
+                            UsarTEF.Nao_Confirma_TEF(TipoTEF, CreditoPrimeiroCartao(), NSU)
                             FrmDesbloqueia()
                             If UsarTEF.Resposta_Negativa_TEF <> "" Then
                                 FrmEvento()
@@ -437,7 +437,7 @@ Finallysucess:
 
                         If C_dblCampo(txtCartao.Text) > 0 And TipoOperacaoTEF = "CARTAO" And ComCLS.UsandoECF = True And Licenca_TEF = True And TipoTEF <> "" And ComCLS.FrmVenda <> "Entrega" Then
                             ' In split mode the card type comes from this part's row. Outside
-                            ' split mode it comes from CartoesCredito(0).
+                            ' split mode it comes from the first chosen card.
                             If PagamentoTEF(dtsDesdobraMesa.Tables(0).Rows(0).Item("Tipo Cartão"), TipoTEF, TipoOperacaoTEF, txtCartao.Text, Me, lblAprovacaoTEF, txtCartao, txtTotal.Text, ComCLS.ConfigEstado) = True Then
                                 EncerrouECFOK = True
                                 ImprimeuCupom = True
@@ -445,7 +445,7 @@ Finallysucess:
                                 FinallyPagamento = False
                                 Exit Function
                             End If
-                            If CartoesCredito(0).Credito = "CHEQUE" Then
+                            If CreditoPrimeiroCartao() = "CHEQUE" Then
                                 txtCheque.Text = FormataPreco(C_dblCampo(txtCheque.Text) + C_dblCampo(txtCartao.Text))
                                 txtCartao.Text = ""
                                 If C_dblCampo(ChequeParcelaQTDE) = 0 Then
@@ -461,14 +461,14 @@ Finallysucess:
 
                         If C_dblCampo(txtCartao.Text) > 0 And TipoOperacaoTEF = "CARTAO" And ComCLS.UsandoECF = True And Licenca_TEF = True And TipoTEF <> "" And ComCLS.FrmVenda <> "Entrega" Then
 
-                            If PagamentoTEF(CartoesCredito(0).Credito, TipoTEF, TipoOperacaoTEF, txtCartao.Text, Me, lblAprovacaoTEF, txtCartao, txtTotal.Text, ComCLS.ConfigEstado) = True Then
+                            If PagamentoTEF(CreditoPrimeiroCartao(), TipoTEF, TipoOperacaoTEF, txtCartao.Text, Me, lblAprovacaoTEF, txtCartao, txtTotal.Text, ComCLS.ConfigEstado) = True Then
                                 EncerrouECFOK = True
                                 ImprimeuCupom = True
                             Else
                                 FinallyPagamento = False
                                 Exit Function
                             End If
-                            If CartoesCredito(0).Credito = "CHEQUE" Then
+                            If CreditoPrimeiroCartao() = "CHEQUE" Then
                                 txtCheque.Text = FormataPreco(C_dblCampo(txtCheque.Text) + C_dblCampo(txtCartao.Text))
                                 txtCartao.Text = ""
                                 If C_dblCampo(ChequeParcelaQTDE) = 0 Then
@@ -571,7 +571,7 @@ ErroEncerraCupom:
                             Exit Function
                         End If
                         ImprimirTEF = False
-                        UsarTEF.Nao_Confirma_TEF(TipoTEF, CartoesCredito(0).Credito, NSU)
+                        UsarTEF.Nao_Confirma_TEF(TipoTEF, CreditoPrimeiroCartao(), NSU)
                         FrmDesbloqueia()
                         If UsarTEF.Resposta_Negativa_TEF <> "" Then
                             FrmEvento()
@@ -598,7 +598,7 @@ ErroEmiteCupom:
                             GoTo ChecandoCOO
                         End If
                         ImprimirTEF = False
-                        UsarTEF.Nao_Confirma_TEF(TipoTEF, CartoesCredito(0).Credito, NSU)
+                        UsarTEF.Nao_Confirma_TEF(TipoTEF, CreditoPrimeiroCartao(), NSU)
 
                         FrmDesbloqueia()
                         If UsarTEF.Resposta_Negativa_TEF <> "" Then
@@ -658,7 +658,7 @@ EsperandoCOO:
                                 arzCOOUsado = ""
                                 If ImprimirTEF = True Then
                                     ImprimirTEF = False
-                                    UsarTEF.Nao_Confirma_TEF(TipoTEF, CartoesCredito(0).Credito, NSU)
+                                    UsarTEF.Nao_Confirma_TEF(TipoTEF, CreditoPrimeiroCartao(), NSU)
 
                                     FrmDesbloqueia()
                                     If UsarTEF.Resposta_Negativa_TEF <> "" Then
@@ -703,7 +703,7 @@ EsperandoCOO:
 
                         If UsarECF.ImprimeTEFECF(ComCLS.Config_Perifericos_Modelo_ECF, Doc_TEF, UsarTEF.Config_Vias_TEF, ValorCartao, CartaoTICKET, ComCLS.CaixaNumero, ComCLS.comTempECF, ComCLS.ConexaoDadosLocal, ComCLS.Config_Perifericos_Serie_ECF, ComCLS.Config_Data_Movimento_ECF, ComCLS.ConfigLoja, ComCLS.Config_Perifericos_Numero_ECF, True, arzCOOUsado, ValorCartao) = True Then
                             Sleep(500)
-                            If UsarTEF.Confirma_TEF(False, TipoTEF, CartoesCredito(0).Credito, NSU) = False Then
+                            If UsarTEF.Confirma_TEF(False, TipoTEF, CreditoPrimeiroCartao(), NSU) = False Then
                                 ' These two replies end the whole application with End after the
                                 ' message is shown.
                                 If UsarTEF.Resposta_Negativa_TEF = "ENCERRA APLICATIVO" Then
@@ -727,7 +727,7 @@ EsperandoCOO:
 
                         Else
 
-                            If UsarTEF.Nao_Confirma_TEF(TipoTEF, CartoesCredito(0).Credito, NSU) = False Then
+                            If UsarTEF.Nao_Confirma_TEF(TipoTEF, CreditoPrimeiroCartao(), NSU) = False Then
 
                                 If UsarTEF.Resposta_Negativa_TEF = "ENCERRA APLICATIVO" Then
                                     MsgBox("O aplicativo será encerrado, ative o gerenciador padrão e tente novamente !", MsgBoxStyle.Information, "TEF")
@@ -1471,5 +1471,14 @@ FimFreePass:
                 EstouNoF2 = False
             End Try
         End If
+    End Function
+
+    ''' <summary>
+    ''' The first chosen card's credit type (slot 1 of the older card array); empty when no card was
+    ''' chosen, as a cheque-only TEF payment has none.
+    ''' </summary>
+    Private Function CreditoPrimeiroCartao() As String
+        If CartoesCredito Is Nothing OrElse CartoesCredito.Count = 0 Then Return ""
+        Return CartoesCredito(0).Credito
     End Function
 End Class
