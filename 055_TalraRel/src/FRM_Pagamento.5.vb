@@ -11,7 +11,7 @@ Partial Public Class FRM_Pagamento
     ''' parts remain. Once past the EstouNoF2 check, every Exit Function passes through the Finally
     ''' block at the end. ModoBackGround, TEF and ValorCompletoTef go to the validation and drawer
     ''' steps; guidVendaGravarTexto (the form's GuidVendaGravar when not given) keys the records.
-    ''' IDecf is the caller's ECF record id, kept as passed.
+    ''' IDecf returns the G-ECF record's NSU when the coupon goes through a G-ECF, else keeps its value.
     ''' </summary>
     Public Function FinallyPagamento(ByVal CartaoDeleta As Boolean, Optional ByRef IDecf As String = Nothing, Optional ByVal ModoBackGround As Boolean = False, Optional ByVal guidVendaGravarTexto As String = Nothing, Optional ByVal ValorCompletoTef As Boolean = True, Optional ByVal TEF As Boolean = False) As Boolean
 
@@ -843,7 +843,8 @@ ImprimeContraValeECF:
                     ' For "G-ECF" the coupon data is written to the database here. A failure
                     ' offers emergency mode only when BNF is available.
                     If ComCLS.Config_Perifericos_Modelo_ECF = "G-ECF" Then
-                        If ComCLS.GravaBancoGECF(ComCLS.ConexaoDados, False, "0001", Now(), ComCLS.ConsultaNomePC(), ComCLS.CupomPgto, ComCLS.ConexaoDadosLocal, False, EncerrouECFOK, PontuouPorValor, OriginalDinheiro, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, txtCortesia.Text, FormataPreco(ValorASubtrair), Negativo, arzNumero, "", ClienteEcfNfe.CPF, ClienteEcfNfe.Nome, ClienteEcfNfe.Endereco, "Mesa", TextoCupom, ValorCV, False, "C:\Ms\SelleRioNet\TEF\Req\Arquivo." & C_dblCampo(ComCLS.CaixaNumero).ToString("000"), TipoTEF, ImprimeuCupom, 0, 0, False, "") = False Then
+                        Dim nsuGECF As Integer
+                        If ComCLS.GravaBancoGECF(ComCLS.ConexaoDados, False, "0001", Now(), ComCLS.ConsultaNomePC(), ComCLS.CupomPgto, ComCLS.ConexaoDadosLocal, False, EncerrouECFOK, PontuouPorValor, OriginalDinheiro, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, txtCortesia.Text, FormataPreco(ValorASubtrair), Negativo, arzNumero, "", ClienteEcfNfe.CPF, ClienteEcfNfe.Nome, ClienteEcfNfe.Endereco, "Mesa", TextoCupom, ValorCV, False, "C:\Ms\SelleRioNet\TEF\Req\Arquivo." & C_dblCampo(ComCLS.CaixaNumero).ToString("000"), TipoTEF, ImprimeuCupom, 0, 0, False, "", nsuUsado:=nsuGECF) = False Then
 
                             If TemBNF() = True Then
                                 ECF_OK = False
@@ -866,6 +867,8 @@ ImprimeContraValeECF:
                                 Exit Function
                             End If
                         End If
+                        ' The G-ECF record's NSU is the caller's ECF id.
+                        IDecf = nsuGECF.ToString
                     End If
                     ' The ECF path skips NFD numbering and printing and resumes at the shared
                     ' recording steps.
