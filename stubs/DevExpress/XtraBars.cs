@@ -62,6 +62,8 @@ namespace DevExpress.XtraBars
         public LinkPersistInfo(BarItem item) : this(item, false) { }
         public LinkPersistInfo(BarItem item, bool beginGroup) { Item = item; BeginGroup = beginGroup; }
         public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, BarItemPaintStyle paintStyle) : this(item) { UserPaintStyle = paintStyle; }
+        // A link with its own caption shows that caption instead of the item's.
+        public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string caption) : this(item) { if (userDefine == BarLinkUserDefines.Caption) UserCaption = caption; }
         public LinkPersistInfo(BarLinkUserDefines userDefine, bool visible, BarItem item, bool beginGroup) : this(item, beginGroup) { Visible = visible; }
         public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string caption, bool beginGroup, bool visible, bool mostRecentlyUsed, int width, object keyTip, BarItemPaintStyle paintStyle)
             : this(item, beginGroup) { Visible = visible; UserPaintStyle = paintStyle; }
@@ -69,11 +71,14 @@ namespace DevExpress.XtraBars
         public BarItemPaintStyle UserPaintStyle { get; }
         public BarItem Item { get; }
         public bool BeginGroup { get; }
+        public string UserCaption { get; }
         internal void AddTo(ToolStripItemCollection items, bool inMenu)
         {
             if (!Visible) return;
             if (BeginGroup && items.Count > 0) items.Add(new ToolStripSeparator());
-            items.Add(Item.NewMenu(inMenu));
+            var m = Item.NewMenu(inMenu);
+            if (UserCaption != null) Item.SetLinkCaption(m, UserCaption);
+            items.Add(m);
         }
     }
 
@@ -106,6 +111,7 @@ namespace DevExpress.XtraBars
         string caption = ""; BarItemVisibility visibility; bool enabled = true; int imageIndex = -1;
         BarShortcut shortcut; BarItemPaintStyle paintStyle; BarItemLinkAlignment alignment;
         readonly Dictionary<ToolStripMenuItem, bool> menus = new Dictionary<ToolStripMenuItem, bool>();
+        readonly Dictionary<ToolStripMenuItem, string> linkCaptions = new Dictionary<ToolStripMenuItem, string>();
         internal BarManager Manager;
 
         public BarItem()
@@ -152,11 +158,13 @@ namespace DevExpress.XtraBars
 
         internal IEnumerable<ToolStripMenuItem> Menus => menus.Keys;
 
+        internal void SetLinkCaption(ToolStripMenuItem m, string linkCaption) { linkCaptions[m] = linkCaption; m.Text = linkCaption; }
+
         internal void Sync() { foreach (var kv in menus) Sync(kv.Key, kv.Value); }
 
         void Sync(ToolStripMenuItem m, bool inMenu)
         {
-            m.Text = caption;
+            m.Text = linkCaptions.TryGetValue(m, out var c) ? c : caption;
             m.Available = visibility != BarItemVisibility.Never && visibility != BarItemVisibility.OnlyInCustomizing;
             m.Enabled = enabled;
             var images = Manager?.Images as ImageList;
