@@ -39,8 +39,9 @@ Public Class ConfigFile
         Try
             ' The buffer holds 255 characters plus the terminator, so longer values are cut.
             Dim SB As New StringBuilder(256)
+            ' Mono cannot marshal a null string through a Declare; Windows reads a null default as "".
             Dim Ret As Int32 = GetPrivateProfileString _
-            (grupo, key, padrao, SB, SB.Capacity, [file])
+            (grupo, key, If(padrao, ""), SB, SB.Capacity, [file])
             ' Ret is 0 for an empty stored value too, so an empty entry also returns padrao.
             If Ret Then
                 Ler = Left(SB.ToString, Ret)
