@@ -1111,6 +1111,14 @@ CREATE TABLE [ConfiguracaoAmbienteNFe] (
 [Loja] int NULL
 )
 GO
+CREATE TABLE [ConfiguracaoDadosFiscaisCNFM] (
+[Aliquota] decimal(18,4) NULL DEFAULT 0,
+[Tributo] varchar(100) NULL,
+[CFOP] int NULL DEFAULT 0,
+[CST] varchar(3) NULL,
+[CSOSN] bit NULL DEFAULT 0
+)
+GO
 CREATE TABLE [ConfiguracaoImpostoWelsaren] (
 [Imposto] decimal(18,4) NULL DEFAULT 0,
 [CodigoLoja] int NULL DEFAULT 0
@@ -1750,8 +1758,10 @@ CREATE TABLE [Configurações Vendas] (
 [Imprimir Cabeçalho Nos Pedidos] varchar(100) NULL,
 [Imprimir Comprovante Cancelamento F9] varchar(100) NULL,
 [Imprimir Comprovante de Transferência de Item] varchar(100) NULL,
+[Imprimir Comprovante de Transferência de Mesa/Cartão] bit NULL DEFAULT 0,
 [Numeração Mesa Restrita Fim] varchar(100) NULL,
 [Numeração Mesa Restrita Inicio] varchar(100) NULL,
+[Não Arrendondar 1/3 Relatórios] bit NULL DEFAULT 0,
 [Não Carrega Ultimo Atendente] varchar(100) NULL,
 [Não Imprimir Produtos F3] varchar(100) NULL,
 [Número Dias Conta Assinada] int NULL DEFAULT 0,
@@ -1837,6 +1847,19 @@ CREATE TABLE [ConfiguracoesSat] (
 [Senha] varchar(100) NULL,
 [TipoInterfaceRede] int NULL DEFAULT 0,
 [VersaoLayout] int NULL DEFAULT 0
+)
+GO
+CREATE TABLE [ConfiguracoesSocioTorcedor] (
+[Habilitado] bit NULL DEFAULT 0,
+[GravarLog] bit NULL DEFAULT 0,
+[CaminhoIntegracao] varchar(255) NULL,
+[NomeArquivoAssociado] varchar(100) NULL,
+[NomeArquivoProduto] varchar(100) NULL,
+[ServidorFTP] varchar(100) NULL,
+[Porta] varchar(10) NULL,
+[Usuario] varchar(100) NULL,
+[Senha] varchar(255) NULL,
+[CaminhoSaidaIntegracao] varchar(255) NULL
 )
 GO
 CREATE TABLE [ConfiguracoesTef] (
@@ -7978,6 +8001,14 @@ GO
 CREATE PROCEDURE [Configuracoes_Vendas_Seleciona]
 AS
 SELECT * FROM [Configurações Vendas]
+GO
+CREATE PROCEDURE [ConfiguracaoDadosFiscaisCNFM_Select]
+AS
+SELECT * FROM [ConfiguracaoDadosFiscaisCNFM]
+GO
+CREATE PROCEDURE [ConfiguracoesSocioTorcedorSeleciona]
+AS
+SELECT * FROM [ConfiguracoesSocioTorcedor]
 GO
 CREATE PROCEDURE [ConfiguracoesSat_Seleciona]
 AS
