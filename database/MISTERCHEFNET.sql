@@ -1324,6 +1324,7 @@ CREATE TABLE [Configurações Conta] (
 )
 GO
 CREATE TABLE [Configurações Controles] (
+[hora_inicio_inventario_SPED] datetime NULL,
 [GeraBlocoHMensal] varchar(100) NULL,
 [GeraBlocoHFev] varchar(100) NULL,
 [Obrigatoriedade_Regiao] bit NULL DEFAULT 0,
@@ -13736,6 +13737,10 @@ GO
 INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Senha], [Membro de Perfil], [Loja]) VALUES (1, 'ADMINISTRADOR', '', 0, 1)
 GO
 INSERT INTO [Configurações Balcao] ([Digitacao por Codigo no Touch]) VALUES (0)
+GO
+INSERT INTO [NFe] ([ValidarNCM_NFCe], [Homologacao_NFCe], [AssinarXML_NFCe], [ProcessamentoSincrono_NFCe], [Loja]) VALUES ('False', 'True', 'False', 'False', 1)
+GO
+INSERT INTO [ImpressorasCodigos] ([Código Impressora], [Modelo Impressora], [Expandido], [Normal], [Corte Total], [Corte Parcial], [Centralizado], [CentralizadoFim], [Negrito], [NegritoFim], [ExpandidoFim]) VALUES (1, 'MECAF 402', '', '', 0, '', '', '', '', '', '')
 GO
 INSERT INTO [Configurações Boqueta] ([Imprimir Boqueta Balcao]) VALUES (0)
 GO

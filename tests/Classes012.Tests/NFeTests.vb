@@ -56,7 +56,7 @@ Public Class NFeTests
         Dim nomeCertificado As String = "CN=RESTAURANTE NFE " & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
         CertificadoNaLoja(nomeCertificado.Substring(3))
         Try
-            Ambiente.Consulta("INSERT INTO [NFe] ([ImpressaoRetratoDanfe], [Homologacao], [VersaoEmissor], [VersaoLayout], [NaturezaOp], [AssinarXMLNFe], [ApresentarTextoLeiOlhoNoImposto_NFe], [Serie]) " &
+            Ambiente.Consulta("DELETE FROM [NFe]; INSERT INTO [NFe] ([ImpressaoRetratoDanfe], [Homologacao], [VersaoEmissor], [VersaoLayout], [NaturezaOp], [AssinarXMLNFe], [ApresentarTextoLeiOlhoNoImposto_NFe], [Serie]) " &
                               "VALUES ('True', 'True', '1.72', '4.00', 'VENDA', 'True', 'False', '918'); " &
                               "DELETE FROM [IBGE UF] WHERE [Sigla UF] = 'SP'; DELETE FROM [IBGE Municipio] WHERE [Codigo IBGE] = 3550308; " &
                               "INSERT INTO [IBGE UF] ([Codigo IBGE], [Sigla UF]) VALUES (35, 'SP'); INSERT INTO [IBGE Municipio] ([Codigo IBGE], [Municipio]) VALUES (3550308, 'SAO PAULO'); " &
