@@ -5704,7 +5704,14 @@ CREATE TABLE [terminal server] (
 [entrega ecf] bit NULL DEFAULT 0,
 [touch nfd] bit NULL DEFAULT 0,
 [touch ecf] bit NULL DEFAULT 0,
-[usuario] varchar(100) NULL
+[usuario] varchar(100) NULL,
+[Portaria] bit NULL DEFAULT 0,
+[Terminal de Lançamento] bit NULL DEFAULT 0,
+[Fidelidade] bit NULL DEFAULT 0,
+[NFe] bit NULL DEFAULT 0,
+[Monitoramento] bit NULL DEFAULT 0,
+[guid] varchar(50) NULL,
+[guid_ped] varchar(50) NULL
 )
 GO
 CREATE TABLE [Ticket 1a1 ECF] (
@@ -10785,8 +10792,9 @@ AS
 SELECT * FROM [Lojas]
 GO
 CREATE PROCEDURE [Lojas_Seleciona_Registro]
+@Loja int = NULL
 AS
-SELECT * FROM [Lojas]
+SELECT * FROM [Lojas] WHERE (@Loja IS NULL OR [Código Loja] = @Loja)
 GO
 CREATE PROCEDURE [Lojas_Update_Registro_01_24]
 @Loja int = NULL,
