@@ -56,8 +56,7 @@ Public Class NFeTests
         Dim nomeCertificado As String = "CN=RESTAURANTE NFE " & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
         CertificadoNaLoja(nomeCertificado.Substring(3))
         Try
-            Ambiente.Consulta("DELETE FROM [NFe]; INSERT INTO [NFe] ([ImpressaoRetratoDanfe], [Homologacao], [VersaoEmissor], [VersaoLayout], [NaturezaOp], [AssinarXMLNFe], [ApresentarTextoLeiOlhoNoImposto_NFe], [Serie]) " &
-                              "VALUES ('True', 'True', '1.72', '4.00', 'VENDA', 'True', 'False', '918'); " &
+            Ambiente.Consulta("UPDATE [NFe] SET [ImpressaoRetratoDanfe] = 'True', [Homologacao] = 'True', [VersaoEmissor] = '1.72', [VersaoLayout] = '4.00', [NaturezaOp] = 'VENDA', [AssinarXMLNFe] = 'True', [ApresentarTextoLeiOlhoNoImposto_NFe] = 'False', [Serie] = '918'; " &
                               "DELETE FROM [IBGE UF] WHERE [Sigla UF] = 'SP'; DELETE FROM [IBGE Municipio] WHERE [Codigo IBGE] = 3550308; " &
                               "INSERT INTO [IBGE UF] ([Codigo IBGE], [Sigla UF]) VALUES (35, 'SP'); INSERT INTO [IBGE Municipio] ([Codigo IBGE], [Municipio]) VALUES (3550308, 'SAO PAULO'); " &
                               "UPDATE [Lojas] SET [CNPJ] = '12.345.678/0001-95', " & ' the schema's store 1 (SP, SAO PAULO) with what an NF-e asks of it
@@ -108,7 +107,7 @@ Public Class NFeTests
             Assert.True(assinatura.CheckSignature())
             Assert.Equal(nomeCertificado, New Security.Cryptography.X509Certificates.X509Certificate2(Convert.FromBase64String(xml.SelectSingleNode("//d:X509Certificate", ns).InnerText)).Subject)
         Finally
-            Ambiente.Consulta("DELETE FROM [NFe] WHERE [Serie] = '918'; DELETE FROM [IBGE UF] WHERE [Sigla UF] = 'SP'; DELETE FROM [IBGE Municipio] WHERE [Codigo IBGE] = 3550308; " &
+            Ambiente.Consulta("UPDATE [NFe] SET [ImpressaoRetratoDanfe] = NULL, [Homologacao] = NULL, [VersaoEmissor] = NULL, [VersaoLayout] = NULL, [NaturezaOp] = NULL, [AssinarXMLNFe] = NULL, [ApresentarTextoLeiOlhoNoImposto_NFe] = NULL, [Serie] = NULL; DELETE FROM [IBGE UF] WHERE [Sigla UF] = 'SP'; DELETE FROM [IBGE Municipio] WHERE [Codigo IBGE] = 3550308; " &
                               "UPDATE [Lojas] SET [CNPJ] = NULL, [Endereço] = NULL, [Número] = NULL, [Bairro] = NULL, " &
                               "[CEP] = NULL, [DDD] = NULL, [Telefone] = NULL, [Inscrição Estadual] = NULL, [SERIE] = NULL, [NOMECERTIFICADO] = NULL, [Num_NFe_Atual] = NULL WHERE [Código Loja] = 1")
             ' certmgr removes a certificate by the unique hash its list shows

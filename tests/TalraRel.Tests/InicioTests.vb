@@ -13,8 +13,6 @@ Public Class InicioTests
 
     Public Sub New()
         Ambiente.Prepara()
-        ' the NF-e settings row the payment screen reads when FuncoesDados creates it
-        Ambiente.Consulta("DELETE FROM [NFe]; INSERT INTO [NFe] ([ValidarNCM_NFCe], [Homologacao_NFCe], [AssinarXML_NFCe], [ProcessamentoSincrono_NFCe], [Loja]) VALUES ('False', 'True', 'False', 'False', 1)")
     End Sub
 
     ' J-054-2: a licence record that is not this machine's is refused before any flag is set
