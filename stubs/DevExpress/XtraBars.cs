@@ -198,7 +198,8 @@ namespace DevExpress.XtraBars
         public int Width { get; set; }
     }
 
-    public class BarLinkContainerItem : BarSubItem { }
+    // A sub-item is a link container shown as a submenu (forms cast their sub-items to BarLinkContainerItem).
+    public class BarSubItem : BarLinkContainerItem { }
 
     // A popup menu shown under the control it is set on (BarManager.SetPopupContextMenu) or where ShowPopup says.
     public class PopupMenu : Component, ISupportInitialize
@@ -235,9 +236,9 @@ namespace DevExpress.XtraBars
     public class BarAppearances { public System.Drawing.Font ItemsFont { get; set; } }
     public class BarProperties { public bool AllowLinkLighting { get; set; } = true; }
 
-    public class BarSubItem : BarItem
+    public class BarLinkContainerItem : BarItem
     {
-        public BarSubItem()
+        public BarLinkContainerItem()
         {
             LinksPersistInfo.Added = l => { foreach (var m in Menus) l.AddTo(m.DropDownItems, true); if (l.Visible) ItemLinks.Add(new BarItemLink(l.Item)); };
         }
