@@ -61,7 +61,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
             ' The wait cursor and progress bar are shown only after validation. The Finally block
             ' restores them on every exit taken after this point.
             Me.Cursor = Cursors.WaitCursor
-            PbAguarde.Visible = True
+            lblAguarde.Visible = True
 
             SelecaoLojas = Replace(SelecaoLojasC, "C.", "")
             SelecaoLojas1 = Replace(SelecaoLojas, "Loja", "[Loja Cliente]")
@@ -623,14 +623,14 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
 
             ' The command text is written before the grid is loaded, so it is on file even when
             ' the load fails.
-            UsarCLS.GravaArquivoTexto("C:\Ms\SelleRioNet\Comando.txt", Comando)
+            GravaArquivoTexto("C:\Ms\SelleRioNet\Comando.txt", Comando)
             ' On a load failure the function returns False. The Finally block still hides the
             ' progress bar and restores the cursor.
             If Not CarregaGridTotalLocal(ConexaoFuncoesDados, Me.GridControl2, Comando, UsarCLS.TemWEB) Then
                 Call MontaMsgBox("Erro ao carregar os dados do relatório!", 3, UsarCLS.paf_nome)
                 Exit Function
             End If
-            PbAguarde.Visible = False
+            lblAguarde.Visible = False
             Me.Cursor = Cursors.Default
             ' An empty result still counts as success. Focus goes back to the start date so the
             ' period can be changed.
@@ -644,7 +644,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
         Finally
-            PbAguarde.Visible = False
+            lblAguarde.Visible = False
             Me.Cursor = Cursors.Default
         End Try
         Return Retorno

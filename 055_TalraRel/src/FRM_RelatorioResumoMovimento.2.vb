@@ -3,7 +3,6 @@ Imports DevExpress.XtraPrinting
 Partial Public Class FRM_RelatorioResumoMovimento
     Inherits DevExpress.XtraEditors.XtraForm
 
-#Region "Ao Abrir o Formulario"
     Private Sub FRM_RelatorioResumoMovimento_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' PageLoad returns False only after an exception, and then the form closes at once.
@@ -108,9 +107,6 @@ Partial Public Class FRM_RelatorioResumoMovimento
         End Try
     End Function
 
-#End Region
-
-#Region "Limpa Campos"
     Private Sub LimpaCampos()
         Try
             ' Both dates default to today with no time part.
@@ -120,18 +116,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
         Catch ex As Exception
         End Try
     End Sub
-#End Region
 
-#Region "Botão Sair"
-    Private Sub PbMenuFim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuFim.Click
-        Try
-            FechaTela()
-        Catch ex As Exception
-        End Try
-    End Sub
-#End Region
-
-#Region "Ao Presionar Teclas"
     Private Sub FRM_Bloqueio2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
             If e.KeyCode = Keys.Escape Then
@@ -142,6 +127,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
         Catch ex As Exception
         End Try
     End Sub
+
     ''' <summary>
     ''' Dates are reset to today before closing.
     ''' </summary>
@@ -152,9 +138,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
         Catch ex As Exception
         End Try
     End Sub
-#End Region
 
-#Region "Ao Clica No Botão Filtrar"
     Private Sub btFiltrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btFiltrar.Click
         Try
             Call ClickFiltro()
@@ -172,9 +156,6 @@ Partial Public Class FRM_RelatorioResumoMovimento
         End Try
     End Sub
 
-#End Region
-
-#Region "Imprime o Resumo de Movimento"
     Private Function PrintResumoMovimento() As Boolean
         PrintResumoMovimento = False
         UsarCLS.RotinaErro = "PrintResumoMovimento"
@@ -195,7 +176,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             TituloRelatorio = "Resumo de Movimento"
             arzDataUmRelatorio = txtDataInicio.Text
             arzDataDoisRelatorio = txtDataFim.Text
-            AddHandler Link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
+            AddHandler Link.CreatePageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim pfHeaderArea As PageFooterArea = New PageFooterArea()
             pfHeaderArea.Content.Add("Página {0} of {1}")
             pfHeaderArea.LineAlignment = BrickAlignment.Near
@@ -221,9 +202,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             System.Windows.Forms.Cursor.Current = Cursors.Default
         End Try
     End Function
-#End Region
 
-#Region "Seta o foco"
     ''' <summary>
     ''' Runs on every repaint, so each repaint moves focus back to the start date.
     ''' </summary>
@@ -233,9 +212,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
         Catch ex As Exception
         End Try
     End Sub
-#End Region
 
-#Region "Botao marcar todos"
     Private Sub btMarcarTodos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btMarcarTodos.Click
         Try
             MarcaDesmarca()
@@ -262,54 +239,6 @@ Partial Public Class FRM_RelatorioResumoMovimento
         End Try
     End Sub
 
-#End Region
-
-#Region "Imprime"
-    Private Sub PbMenuImprimeResumo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuImprimeResumo.Click
-        Try
-            Call PrintResumoMovimento()
-        Catch ex As Exception
-        End Try
-    End Sub
-
-
-    Private Sub PbMenuExportarExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportarExcel.Click
-        Try
-            If GridView2.DataRowCount = 0 Then
-                MontaMsgBox("Lista sem dados!", 2, UsarCLS.paf_nome)
-                Exit Sub
-            End If
-            ' Arguments are the default folder, the suggested file name and the save dialog
-            ' filter.
-            ExportaRelatoriosExcel(GridControl2, "C:\Ms\SelleRioNet\Relatorios\", "ResumoMovimento.xls", "Arquivos Excel (*.xls)|*.xls")
-        Catch ex As Exception
-        End Try
-    End Sub
-
-    Private Sub PbMenuExportarTXT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportarTXT.Click
-        Try
-            If GridView2.DataRowCount = 0 Then
-                MontaMsgBox("Lista sem dados!", 2, UsarCLS.paf_nome)
-                Exit Sub
-            End If
-            ExportaRelatoriosTXT(GridView2, "C:\Ms\SelleRioNet\Relatorios\", "ResumoMovimento.txt", "Arquivos Texto (*.txt)|*.txt", "", True)
-        Catch ex As Exception
-        End Try
-    End Sub
-
-    Private Sub PbMenuExportarHtml_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportarHtml.Click
-        Try
-            If GridView2.DataRowCount = 0 Then
-                MontaMsgBox("Lista sem dados!", 2, UsarCLS.paf_nome)
-                Exit Sub
-            End If
-            ExportaRelatoriosHTML(GridView2, "C:\Ms\SelleRioNet\Relatorios\", "ResumoMovimento.html", "Arquivos Texto (*.html)|*.html")
-        Catch ex As Exception
-        End Try
-    End Sub
-#End Region
-
-#Region "Mudou a Caixa"
     Private Sub ChkCortesias_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             AjustaColunas(GridControl2, GridView2)
@@ -317,9 +246,6 @@ Partial Public Class FRM_RelatorioResumoMovimento
         Catch ex As Exception
         End Try
     End Sub
-#End Region
-
-#Region "Montagem das colunas"
 
     ''' <summary>
     ''' Columns are rebuilt from data: a hidden DATA column, one summed column per distinct [Tipo
@@ -409,37 +335,27 @@ Partial Public Class FRM_RelatorioResumoMovimento
         End Try
     End Sub
 
-#End Region
-
-
-#Region "Mudou Operador"
     Private Sub ChkCaixa_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             AjustaColunas(GridControl2, GridView2)
         Catch ex As Exception
         End Try
     End Sub
-#End Region
 
-#Region "Ao Clicar no checks de operador"
     Private Sub ChkOperador_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             AjustaColunas(GridControl2, GridView2)
         Catch ex As Exception
         End Try
     End Sub
-#End Region
 
-#Region "Ao Clicar no checks de Periodo"
     Private Sub ChkPeriodo_CheckedChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             AjustaColunas(GridControl2, GridView2)
         Catch ex As Exception
         End Try
     End Sub
-#End Region
 
-#Region "Botão Filtrar"
     Private Function ClickFiltro() As Boolean
         ' Disabled so the button cannot start a second run while DoEvents pumps messages. The
         ' Finally block re-enables it, also after the early Exit Function paths.
@@ -512,7 +428,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             ' =5)" becomes "(Loja =5)". Every "R." in the text is removed, not only the prefix.
             SelecaoLojas = Replace(SelecaoLojasC, "R.", "")
 
-            PbAguarde.Visible = True
+            lblAguarde.Visible = True
 
             Me.Cursor = Cursors.WaitCursor
             ' Lets the wait indicator and cursor paint before the queries block the UI thread.
@@ -530,7 +446,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
                 AdicionaProdutosFornecedorDS()
             Else
                 AdicionaProdutosCIBDS()
-                AdicionaProdutosBrevitaDS()
+                AdicionaProdutosDorvotroDS()
             End If
             AdicionaProdutosSetorDS()
             Try
@@ -545,15 +461,12 @@ Partial Public Class FRM_RelatorioResumoMovimento
             UsarCLS.MontaMsgErro(EX.Message, True)
             UsarCLS.MontaInsertErro(EX.Message)
         Finally
-            PbAguarde.Visible = False
+            lblAguarde.Visible = False
             Me.Cursor = Cursors.Default
             btFiltrar.Enabled = True
         End Try
     End Function
 
-#End Region
-
-#Region "Ao Ocultar"
     ''' <summary>
     ''' Keeps every group expanded after the user regroups the summary.
     ''' </summary>
@@ -563,9 +476,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
         Catch ex As Exception
         End Try
     End Sub
-#End Region
 
-#Region "Adiciona Periodo ao dataset"
     Private Function AdicionarPeriodo() As Boolean
         AdicionarPeriodo = False
         UsarCLS.RotinaErro = "AdicionarPeriodo"
@@ -589,6 +500,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
         End Try
 
     End Function
+
     ''' <summary>
     ''' Always the first row of the summary, naming the shift chosen in cbPeriodo, with an unknown
     ''' index shown as all shifts.
@@ -616,8 +528,5 @@ Partial Public Class FRM_RelatorioResumoMovimento
         End Try
 
     End Function
-
-#End Region
-
 
 End Class

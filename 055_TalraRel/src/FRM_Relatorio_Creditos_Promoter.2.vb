@@ -3,11 +3,10 @@ Imports System.Data.OleDb
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraPrinting.BrickGraphics
+Imports FuncoesDados.FuncoesDados
 
 Partial Public Class FRM_Relatorio_Creditos_Promoter
     Inherits DevExpress.XtraEditors.XtraForm
-
-#Region "Configuração Inicial"
 
     Private Sub FRM_RelatorioComissoes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -84,10 +83,6 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
         End Try
     End Sub
 
-#End Region
-
-#Region "Caregar Dados"
-
     Private Sub btFiltrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btFiltrar.Click
         Try
             CarregaRelatorio()
@@ -145,7 +140,7 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
             SelecaoLojasC = SelecaoLojasC + ")"
 
             ' DoEvents lets the wait indicator paint before the query blocks the UI thread.
-            PbAguarde.Visible = True
+            lblAguarde.Visible = True
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             System.Windows.Forms.Application.DoEvents()
 
@@ -191,7 +186,7 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
 
 
             ' The query text is written to this file before it runs.
-            UsarCLS.GravaArquivoTexto("C:\Ms\Misterchefnet\Comando.txt", Sql)
+            GravaArquivoTexto("C:\Ms\Misterchefnet\Comando.txt", Sql)
 
             If CarregaGridTotalLocal(UsarCLS.ConexaoDados, GridControl2, Sql, UsarCLS.TemWEB) = False Then
                 MontaMsgBox("Erro ao carregar grade !", 2, UsarCLS.paf_nome)
@@ -201,7 +196,7 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
             ' The cursor is reset before the message box so the message is not shown under a wait
             ' cursor.
             Me.Cursor = System.Windows.Forms.Cursors.Default
-            PbAguarde.Visible = False
+            lblAguarde.Visible = False
 
             ' With no rows, focus returns to the start date for a new search.
             If GridView1.DataRowCount = 0 Then
@@ -216,22 +211,10 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
             UsarCLS.MontaMsgErro(ex.Message(), True)
             UsarCLS.MontaInsertErro(ex.Message())
         Finally
-            PbAguarde.Visible = False
+            lblAguarde.Visible = False
             Me.Cursor = System.Windows.Forms.Cursors.Default
         End Try
     End Function
-
-#End Region
-
-#Region "CloseFRM"
-
-    Private Sub PbMenuFim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuFim.Click
-        Try
-            CloseFRM()
-        Catch ex As Exception
-
-        End Try
-    End Sub
 
     Private Sub FRM_Bloqueio2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
@@ -251,10 +234,6 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
 
         End Try
     End Sub
-
-#End Region
-
-#Region "Carrega Produtos"
 
     ''' <summary>
     ''' Regrouping collapses the groups, so they are expanded again to keep every row visible.
@@ -287,17 +266,6 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
                 CarregaProdutos(True, False)
                 e.Handled = False
             End If
-        Catch ex As Exception
-
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Loads the products of all promoters in the chosen stores, regardless of the focused row.
-    ''' </summary>
-    Private Sub PbMenuSelecionaProdutosTodosAtendentes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuSelecionaProdutosTodosAtendentes.Click
-        Try
-            CarregaProdutos(False, True)
         Catch ex As Exception
 
         End Try
@@ -431,7 +399,7 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
 
             Sql = Sql + "	P.Loja "
 
-            UsarCLS.GravaArquivoTexto("C:\Ms\Misterchefnet\Comando.txt", Sql)
+            GravaArquivoTexto("C:\Ms\Misterchefnet\Comando.txt", Sql)
 
             If CarregaGridTotalLocal(UsarCLS.ConexaoDados, GridControl1, Sql, UsarCLS.TemWEB) = False Then
                 CarregaProdutos = False
@@ -464,18 +432,6 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
         End Try
     End Sub
 
-#End Region
-
-#Region "Imprimir"
-
-    Private Sub PbMenuImprimeProdutos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuImprimeProdutos.Click
-        Try
-            PrintProduto80Col()
-        Catch ex As Exception
-
-        End Try
-    End Sub
-
     Private Function PrintProduto80Col() As Boolean
         PrintProduto80Col = False
         UsarCLS.RotinaErro = "PrintProduto80Col"
@@ -499,7 +455,7 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
             arzDataDoisRelatorio = txtDataFim.Text
 
             ' The link is new on every print, so the handler is never attached twice.
-            AddHandler printableLink.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
+            AddHandler printableLink.CreatePageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim pageFooterArea1 As DevExpress.XtraPrinting.PageFooterArea
             pageFooterArea1 = New DevExpress.XtraPrinting.PageFooterArea()
@@ -529,14 +485,6 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
         End Try
     End Function
 
-    Private Sub PbMenuImprimeComissoes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuImprimeComissoes.Click
-        Try
-            PrintComissao80Col()
-        Catch ex As Exception
-
-        End Try
-    End Sub
-
     Private Function PrintComissao80Col() As Boolean
         PrintComissao80Col = False
         UsarCLS.RotinaErro = "PrintComissao80Col"
@@ -557,7 +505,7 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
             arzDataUmRelatorio = txtDataInicio.Text
             arzDataDoisRelatorio = txtDataFim.Text
 
-            AddHandler printableLink.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
+            AddHandler printableLink.CreatePageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim pageFooterArea1 As DevExpress.XtraPrinting.PageFooterArea
             pageFooterArea1 = New DevExpress.XtraPrinting.PageFooterArea()
@@ -585,10 +533,6 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
         End Try
     End Function
 
-#End Region
-
-#Region "Loja"
-
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
             txtDataInicio.Focus()
@@ -596,10 +540,6 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
 
         End Try
     End Sub
-
-#End Region
-
-#Region "Marcar/Desmarcar Lojas"
 
     Private Sub btMarcarTodos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btMarcarTodos.Click
         Try
@@ -630,83 +570,24 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
         End Try
     End Sub
 
-#End Region
-
-#Region "Exportacao ComBarra"
-
-    Private Sub PbMenuExportaExcelComissoes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportaExcelComissoes.Click
+    ''' <summary>
+    ''' Exceptions are ignored here because there are cases where no grid exists.
+    ''' </summary>
+    Private Sub GridView5_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GridView5.MouseDown
         Try
-            If GridView1.DataRowCount = 0 Then
-                MontaMsgBox("Lista sem dados !", 1, UsarCLS.paf_nome)
-                Exit Sub
+            '-- clique com o botao direito expande ou recolhe todas as lojas
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                If ExpandirLojas = True Then
+                    GridView5.CollapseAllGroups()
+                    ExpandirLojas = False
+                Else
+                    GridView5.ExpandAllGroups()
+                    ExpandirLojas = True
+                End If
             End If
-
-            ' These are the default folder and file name offered for the export.
-            ExportaRelatoriosExcel(GridControl2, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosCreditosPromoter.xls", "Arquivos Excel (*.xls)|*.xls")
-
         Catch ex As Exception
-
+            '-- ha casos onde nao existe grid
         End Try
     End Sub
-
-    Private Sub PbMenuExportarHtmlComissoes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportarHtmlComissoes.Click
-        Try
-            If GridView1.DataRowCount = 0 Then
-                MontaMsgBox("Lista sem dados !", 1, UsarCLS.paf_nome)
-                Exit Sub
-            End If
-
-            ExportaRelatoriosHTML(GridView1, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosCreditosPromoter.html", "Arquivos html (*.html)|*.html")
-
-        Catch ex As Exception
-
-        End Try
-    End Sub
-
-    Private Sub PbMenuExportarTXTComissoes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportarTXTComissoes.Click
-        Try
-            If GridView1.DataRowCount = 0 Then
-                MontaMsgBox("Lista sem dados !", 1, UsarCLS.paf_nome)
-                Exit Sub
-            End If
-
-            ExportaRelatoriosTXT(GridView1, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosCreditosPromoter.txt", "Arquivos Texto (*.txt)|*.txt", "", True)
-
-        Catch ex As Exception
-
-        End Try
-    End Sub
-
-
-    Private Sub PbMenuExportaExcelProdutos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportaExcelProdutos.Click
-        Try
-            If GridView2.DataRowCount = 0 Then
-                MontaMsgBox("Lista sem dados !", 1, UsarCLS.paf_nome)
-                Exit Sub
-            End If
-
-            ExportaRelatoriosExcel(GridControl1, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosProdutosPromoter.xls", "Arquivos Excel (*.xls)|*.xls")
-
-        Catch ex As Exception
-
-        End Try
-    End Sub
-
-    Private Sub PbMenuExportarHtmlProdutos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportarHtmlProdutos.Click
-        Try
-            If GridView2.DataRowCount = 0 Then
-                MontaMsgBox("Lista sem dados !", 1, UsarCLS.paf_nome)
-                Exit Sub
-            End If
-
-            ExportaRelatoriosHTML(GridView2, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosProdutosPromoter.html", "Arquivos Texto (*.html)|*.html")
-
-        Catch ex As Exception
-
-        End Try
-    End Sub
-
-
-#End Region
 
 End Class

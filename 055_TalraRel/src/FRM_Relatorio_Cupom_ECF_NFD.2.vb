@@ -1,12 +1,19 @@
 Imports ClassesSelleRioNet.ClDiversos
 Imports FuncoesDados
-Imports Interop
 Imports System.Math
 Imports DevExpress.XtraPrinting
 Imports System.Drawing.Printing
 Imports System.Drawing.Bitmap
 Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress
+Imports TalraRel.FuncoesDados.ModuleSql
+Imports TalraRel.FuncoesDados.UsarCLS
+Imports DevExpress.XtraGrid.Columns
+Imports System.Data.SqlClient
+Imports DevExpress.XtraGrid
+Imports PrintDialog = System.Windows.Forms.PrintDialog
+Imports TalraRel.FuncoesDados
+Imports ImpClasses
 
 Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
     Inherits DevExpress.XtraEditors.XtraForm
@@ -148,7 +155,7 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
             ' file name.
             ArmazenaDataExporta = "DT" & Replace(txtDataInicio.Text, "/", "") & "a" & Replace(txtDataFim.Text, "/", "")
             SelecaoLoja = Replace(SelecaoLojaC, "P.", "")
-            PbAguarde.Visible = True
+            lblAguarde.Visible = True
             Me.Cursor = Cursors.WaitCursor
             System.Windows.Forms.Application.DoEvents()
 
@@ -268,7 +275,7 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
 
 
             ' The final query text is written to this file before it is run.
-            UsarCLS.GravaArquivoTexto("C:\Ms\Sellerionet\Comando.txt", SQL)
+            GravaArquivoTexto("C:\Ms\Sellerionet\Comando.txt", SQL)
 
             ' If the grid fails to load, the function returns False. The Finally block still
             ' restores the cursor and indicator.
@@ -279,7 +286,7 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
 
             Me.Cursor = Cursors.Default
 
-            PbAguarde.Visible = False
+            lblAguarde.Visible = False
             ' Zero rows is not a failure: the user sees a message and the function still returns
             ' True.
             If Me.GridView1.DataRowCount = 0 Then
@@ -295,14 +302,14 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
 
         Finally
 
-            PbAguarde.Visible = False
+            lblAguarde.Visible = False
             Me.Cursor = Cursors.Default
 
         End Try
 
     End Function
 
-    Private Sub PbMenuFim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuFim.Click
+    Private Sub btnFim_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnFim.ItemClick
         Try
             CloseFRM()
         Catch ex As Exception
@@ -354,7 +361,7 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
         End Try
     End Sub
 
-    Private Sub PbMenuImprime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuImprime.Click
+    Private Sub btnMenuImprime_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuImprime.ItemClick
         Try
             PrintRelatorioFRM()
 
@@ -388,7 +395,7 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
                 ' Store codes are added to the title, so "LJ01-03" becomes " Loja:01-03".
                 FuncoesDados.TituloRelatorio = ArmazenaRelatorio & Replace(ArmazenaLojaExporta, "LJ", " Loja:")
             End If
-            AddHandler link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
+            AddHandler link.CreatePageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
 
             Footer = New PageFooterArea
@@ -505,7 +512,7 @@ chkPeriodo.CheckedChanged, chkDataCaixa.CheckedChanged, chkCaixa.CheckedChanged
         Try
             If CarregandoTela Then Exit Sub
 
-            PbAguarde.Visible = True
+            lblAguarde.Visible = True
             Me.Cursor = Cursors.WaitCursor
             System.Windows.Forms.Application.DoEvents()
 
@@ -616,50 +623,9 @@ chkPeriodo.CheckedChanged, chkDataCaixa.CheckedChanged, chkCaixa.CheckedChanged
 
         Finally
 
-            PbAguarde.Visible = False
+            lblAguarde.Visible = False
             Me.Cursor = Cursors.Default
 
-        End Try
-    End Sub
-
-    Private Sub PbMenuExportaExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PbMenuExportaExcel.Click
-        Try
-            If Me.GridView1.DataRowCount > 0 Then
-                ' The export only runs when rows exist. The file name joins the date and store
-                ' tags, for example RLTCuponsECFeNFD + DT…a… + LJ01-03 + .xls.
-                ExportaRelatoriosExcel(GridControl2, "C:\Ms\SelleRioNet\Relatorios\", "RLTCuponsECFeNFD" & ArmazenaDataExporta & ArmazenaLojaExporta & ".xls", "Arquivos Excel (*.xls)|*.xls")
-            Else
-                MontaMsgBox("Lista sem dados !", 2, UsarCLS.paf_nome)
-            End If
-
-        Catch ex As Exception
-            Dim erro = ex
-        End Try
-    End Sub
-
-    Private Sub PbMenuExportaHTML_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PbMenuExportaHTML.Click
-        Try
-            If Me.GridView1.DataRowCount > 0 Then
-                ExportaRelatoriosHTML(GridView1, "C:\Ms\SelleRioNet\Relatorios\", "RLTCuponsECFeNFD" & ArmazenaDataExporta & ArmazenaLojaExporta & ".html", "Arquivos Texto (*.html)|*.html")
-            Else
-                MontaMsgBox("Lista sem dados !", 2, UsarCLS.paf_nome)
-            End If
-
-        Catch ex As Exception
-            Dim erro = ex
-        End Try
-    End Sub
-
-    Private Sub PbMenuExportaTXT_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PbMenuExportaTXT.Click
-        Try
-            If Me.GridView1.DataRowCount > 0 Then
-                ExportaRelatoriosTXT(GridView1, "C:\Ms\SelleRioNet\Relatorios\", "RLTCuponsECFeNFD" & ArmazenaDataExporta & ArmazenaLojaExporta & ".txt", "Arquivos Texto (*.txt)|*.txt", "", True)
-            Else
-                MontaMsgBox("Lista sem dados !", 2, UsarCLS.paf_nome)
-            End If
-
-        Catch ex As Exception
-            Dim erro = ex
         End Try
     End Sub
 
@@ -691,6 +657,26 @@ chkPeriodo.CheckedChanged, chkDataCaixa.CheckedChanged, chkCaixa.CheckedChanged
 
         Catch ex As Exception
             Dim erro = ex
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Keeps at least one of ECF, PED and CNFM checked; any other change rebuilds the report
+    ''' columns.
+    ''' </summary>
+    Private Sub chkCNFM_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCNFM.CheckedChanged
+        Try
+            If (chkCNFM.Checked = False) AndAlso ((chkECF.Checked = False) And (chkPED.Checked = False)) Then
+                ' Setting Checked raises this handler again; that nested call sees True, takes the
+                ' Else branch and runs ConfiguraColuna before the warning appears.
+                chkCNFM.Checked = True
+                MsgBox("Não é possível desmarcar todas as condições (ECF, PED e CNFM), deixe ao menos uma marcada !", MsgBoxStyle.Exclamation, paf_nome)
+                Return
+            Else
+                ConfiguraColuna()
+            End If
+        Catch ex As Exception
+
         End Try
     End Sub
 

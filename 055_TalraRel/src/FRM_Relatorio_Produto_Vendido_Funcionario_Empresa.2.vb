@@ -14,7 +14,6 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
         End Try
     End Sub
 
-    ' *** PageLoad
     Private Function PageLoad() As Boolean
         Dim bRetorno As Boolean = False
 
@@ -177,12 +176,12 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
             ArmazenaDataExporta = "DT" & Replace(txtDataInicio.Text, "/", "") & "a" & Replace(txtDataFim.Text, "/", "")
             SelecaoLoja = Replace(SelecaoLojaC, "P.", "")
 
-            PbAguarde.Visible = True
+            lblAguarde.Visible = True
             Me.Cursor = Cursors.WaitCursor
             Application.DoEvents()
 
-            DataInicio = UsarCLS.Formata_DataRelatorios_Dados_ST(txtDataInicio.Text, txtHoraInicio.Text)
-            DataFim = UsarCLS.Formata_DataRelatorios_Dados_ST(txtDataFim.Text, txtHoraFim.Text)
+            DataInicio = Formata_DataRelatorios_Dados_ST(txtDataInicio.Text, txtHoraInicio.Text)
+            DataFim = Formata_DataRelatorios_Dados_ST(txtDataFim.Text, txtHoraFim.Text)
 
             ' The SELECT, GROUP BY and ORDER BY lists are switched by the same four check boxes.
             ' Any column added to or removed from one list must change in the other two as well,
@@ -276,7 +275,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
             ComandoStr = ComandoStr & "	P.[Nome Produto]"
 
             ' The final SQL text is written to this file on every run.
-            UsarCLS.GravaArquivoTexto("C:\Ms\Misterchefnet\Comando.txt", ComandoStr)
+            GravaArquivoTexto("C:\Ms\Misterchefnet\Comando.txt", ComandoStr)
 
             ' On a load failure the function returns False, and the Finally block still hides the
             ' wait indicator.
@@ -286,7 +285,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
             End If
 
             Me.Cursor = Cursors.Default
-            PbAguarde.Visible = False
+            lblAguarde.Visible = False
 
             ' An empty result is reported but still counts as a successful load.
             If GridView2.DataRowCount = 0 Then
@@ -299,7 +298,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
             UsarCLS.MontaMsgErro(EX.Message, True)
             UsarCLS.MontaInsertErro(EX.Message)
         Finally
-            PbAguarde.Visible = False
+            lblAguarde.Visible = False
             Me.Cursor = Cursors.Default
         End Try
 
@@ -307,7 +306,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
 
     End Function
 
-    Private Sub PbMenuFim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuFim.Click
+    Private Sub btnFim_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnFim.ItemClick
         Try
             Call CloseFRM()
         Catch ex As Exception
@@ -351,7 +350,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
         End Try
     End Sub
 
-    Private Sub PbMenuImprime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuImprime.Click
+    Private Sub btnMenuImprime_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuImprime.ItemClick
         Try
             Call PrintRelatorioFRM()
         Catch ex As Exception
@@ -390,7 +389,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
             arzDataUmRelatorio = txtDataInicio.Text
             arzDataDoisRelatorio = txtDataFim.Text
 
-            AddHandler link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
+            AddHandler link.CreatePageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             pfa = New DevExpress.XtraPrinting.PageFooterArea()
             ' {0} and {1} are filled in with the current page number and the page count.
             pfa.Content.Add("Página {0} of {1}")
@@ -458,7 +457,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
         End Try
     End Sub
 
-    Private Sub PbMenuExportaExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportaExcel.Click
+    Private Sub btnMenuExportaExcel_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaExcel.ItemClick
         Try
 
             If GridView2.DataRowCount > 0 Then
@@ -473,7 +472,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
         End Try
     End Sub
 
-    Private Sub PbMenuExportaHTML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportaHTML.Click
+    Private Sub btnMenuExportaHtml_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaHtml.ItemClick
         Try
             If GridView2.DataRowCount > 0 Then
                 ExportaRelatoriosHTML(GridView2, "C:\Ms\MisterChefNet\Relatorios\", "RLTConsumoFuncionarioEmpresa" & ArmazenaDataExporta & ArmazenaLojaExporta & ".html", "Arquivos Texto (*.html)|*.html")
@@ -484,7 +483,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
         End Try
     End Sub
 
-    Private Sub PbMenuExportaTXT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportaTXT.Click
+    Private Sub btnMenuExportaTxt_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaTxt.ItemClick
         Try
             If GridView2.DataRowCount > 0 Then
                 ExportaRelatoriosTXT(GridView2, "C:\Ms\MisterChefNet\Relatorios\", "RLTConsumoFuncionarioEmpresa" & ArmazenaDataExporta & ArmazenaLojaExporta & ".txt", "Arquivos Texto (*.txt)|*.txt", "", True)
@@ -532,7 +531,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
         Try
 
             If CarregandoTela = False Then
-                PbAguarde.Visible = True
+                lblAguarde.Visible = True
                 Me.Cursor = Cursors.WaitCursor
                 Application.DoEvents()
 
@@ -621,7 +620,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
         Finally
-            PbAguarde.Visible = False
+            lblAguarde.Visible = False
             Me.Cursor = Cursors.Default
         End Try
     End Sub

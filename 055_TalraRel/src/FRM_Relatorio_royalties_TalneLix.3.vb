@@ -63,7 +63,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
                 ' Grupo starts as Nothing, which VB compares equal to an empty string. A first row
                 ' with a blank group therefore prints no group header.
                 If Grupo <> GridView2.GetRowCellDisplayText(I, "Grupo") Then
-                    Detalhes = Detalhes & UsarCLS.Expandido & UsarCLS.Formata_Texto_Fixo("G:" & GridView2.GetRowCellDisplayText(I, "Grupo"), 20, 1) & UsarCLS.PulaLinhaImpressao
+                    Detalhes = Detalhes & UsarCLS.Expandido & Formata_Texto_Fixo("G:" & GridView2.GetRowCellDisplayText(I, "Grupo"), 20, 1) & UsarCLS.PulaLinhaImpressao
                     Detalhes = Detalhes & UsarCLS.Normal & "========================================" & UsarCLS.PulaLinhaImpressao
                     Grupo = GridView2.GetRowCellDisplayText(I, "Grupo")
                     qtdegrupo = 0
@@ -74,7 +74,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
                 ' quebragrupo forces a subgroup header when the group changes, even if the new
                 ' group's first subgroup has the same name as the previous one.
                 If SubGrupo <> GridView2.GetRowCellDisplayText(I, "Subgrupo") Or quebragrupo Then
-                    Detalhes = Detalhes & UsarCLS.Expandido & UsarCLS.Formata_Texto_Fixo("  S:" & GridView2.GetRowCellDisplayText(I, "Subgrupo"), 20, 1) & UsarCLS.PulaLinhaImpressao
+                    Detalhes = Detalhes & UsarCLS.Expandido & Formata_Texto_Fixo("  S:" & GridView2.GetRowCellDisplayText(I, "Subgrupo"), 20, 1) & UsarCLS.PulaLinhaImpressao
                     Detalhes = Detalhes & UsarCLS.Normal & "========================================" & UsarCLS.PulaLinhaImpressao
                     Detalhes = Detalhes & UsarCLS.Normal & "Cod. Produto          Qtde         Valor" & UsarCLS.PulaLinhaImpressao
                     Detalhes = Detalhes & UsarCLS.Normal & "========================================" & UsarCLS.PulaLinhaImpressao
@@ -96,9 +96,9 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
 
                 ' Field widths 4+1+10+2+9+1+2+2+9 add up to 40, the same width as the separator
                 ' lines and the column header.
-                Detalhes = Detalhes & UsarCLS.Normal & UsarCLS.Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Código Produto"), 4, 1) & " " & UsarCLS.Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Nome Produto"), 10, 1)
-                Detalhes = Detalhes & "  " & UsarCLS.Formata_Texto_Fixo(quantidade, 9, 3) & " " & UsarCLS.Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Unidade"), 2, 1)
-                Detalhes = Detalhes & "  " & UsarCLS.Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Valor"), 9, 3) & UsarCLS.PulaLinhaImpressao
+                Detalhes = Detalhes & UsarCLS.Normal & Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Código Produto"), 4, 1) & " " & Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Nome Produto"), 10, 1)
+                Detalhes = Detalhes & "  " & Formata_Texto_Fixo(quantidade, 9, 3) & " " & Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Unidade"), 2, 1)
+                Detalhes = Detalhes & "  " & Formata_Texto_Fixo(GridView2.GetRowCellDisplayText(I, "Valor"), 9, 3) & UsarCLS.PulaLinhaImpressao
 
                 qtdesubgrupo = CDblMister(qtdesubgrupo) + CDblMister(GridView2.GetRowCellDisplayText(I, "Quantidade"))
                 qtdegrupo = CDblMister(qtdegrupo) + CDblMister(GridView2.GetRowCellDisplayText(I, "Quantidade"))
@@ -117,7 +117,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
                         Else
                             qtdesubgrupo = FormataDecimal(qtdesubgrupo, 3)
                         End If
-                        Detalhes = Detalhes & UsarCLS.Normal & "    TT SUBGRUPO: " & UsarCLS.Formata_Texto_Fixo(qtdesubgrupo, 9, 3) & "     " & UsarCLS.Formata_Texto_Fixo(FormataPreco(valorsubgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
+                        Detalhes = Detalhes & UsarCLS.Normal & "    TT SUBGRUPO: " & Formata_Texto_Fixo(qtdesubgrupo, 9, 3) & "     " & Formata_Texto_Fixo(FormataPreco(valorsubgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
                         Detalhes = Detalhes & UsarCLS.Normal & " " & UsarCLS.PulaLinhaImpressao
 
                     End If
@@ -132,7 +132,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
                         Else
                             qtdegrupo = FormataDecimal(qtdegrupo, 3)
                         End If
-                        Detalhes = Detalhes & UsarCLS.Normal & "TOTAL GRUPO:     " & UsarCLS.Formata_Texto_Fixo(qtdegrupo, 9, 3) & "     " & UsarCLS.Formata_Texto_Fixo(FormataPreco(valorgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
+                        Detalhes = Detalhes & UsarCLS.Normal & "TOTAL GRUPO:     " & Formata_Texto_Fixo(qtdegrupo, 9, 3) & "     " & Formata_Texto_Fixo(FormataPreco(valorgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
                         Detalhes = Detalhes & UsarCLS.Normal & " " & UsarCLS.PulaLinhaImpressao
                     End If
 
@@ -146,7 +146,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
                         qtdesubgrupo = FormataDecimal(qtdesubgrupo, 3)
                     End If
 
-                    Detalhes = Detalhes & UsarCLS.Normal & "    TT SUBGRUPO: " & UsarCLS.Formata_Texto_Fixo(qtdesubgrupo, 9, 3) & "     " & UsarCLS.Formata_Texto_Fixo(FormataPreco(valorsubgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
+                    Detalhes = Detalhes & UsarCLS.Normal & "    TT SUBGRUPO: " & Formata_Texto_Fixo(qtdesubgrupo, 9, 3) & "     " & Formata_Texto_Fixo(FormataPreco(valorsubgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
                     Detalhes = Detalhes & UsarCLS.Normal & " " & UsarCLS.PulaLinhaImpressao
 
                     'Imprime o Total do Grupo
@@ -157,7 +157,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
                     Else
                         qtdegrupo = FormataDecimal(qtdegrupo, 3)
                     End If
-                    Detalhes = Detalhes & UsarCLS.Normal & "TOTAL GRUPO:     " & UsarCLS.Formata_Texto_Fixo(qtdegrupo, 9, 3) & "     " & UsarCLS.Formata_Texto_Fixo(FormataPreco(valorgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
+                    Detalhes = Detalhes & UsarCLS.Normal & "TOTAL GRUPO:     " & Formata_Texto_Fixo(qtdegrupo, 9, 3) & "     " & Formata_Texto_Fixo(FormataPreco(valorgrupo), 9, 3) & UsarCLS.PulaLinhaImpressao
                     Detalhes = Detalhes & UsarCLS.Normal & " " & UsarCLS.PulaLinhaImpressao
 
 
@@ -204,7 +204,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
 
             ' The file name is the computer name followed by the number returned by
             ' ControleImpressaoRetornaNumero.
-            If Not UsarCLS.GravaArquivoTexto(caminho, Cabecalho & Detalhes & Rodape) Then
+            If Not GravaArquivoTexto(caminho, Cabecalho & Detalhes & Rodape) Then
                 Call MontaMsgBox("Erro ao tentar imprimir no computador: " & Destino & Chr(13) & MENSAGEM_ERRO, 3, UsarCLS.paf_nome)
                 Exit Function
             End If
@@ -226,16 +226,6 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
             Me.Cursor = Cursors.Default
         End Try
     End Function
-
-    Private Sub PowerButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PowerButton3.Click
-        Try
-
-            CloseFRM()
-        Catch excecao As Exception
-            MsgBox(excecao.Message)
-
-        End Try
-    End Sub
 
     ''' <summary>
     ''' Any exception from selecting or clearing is silently ignored.
@@ -296,6 +286,5 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
         End Try
 
     End Function
-
 
 End Class
