@@ -879,9 +879,6 @@ Namespace ClassesMisterChefNet.Configuracoes
         Public Shared Licenca_iRestaurante As Boolean = False
         Public Shared Licenca_PedidoOnline As Boolean = False
         Public Shared Licenca_Mastersaf As Boolean
-        ' The PAF-ECF mode the licence record carries (the older edition read it at position 2741);
-        ' no licence read here sets it, so it stays False.
-        Public Shared ComPAF As Boolean
         Public Shared Config_SocioTorcedor As ConfigSocioTorcedor
         Public Shared EmiteZFechamento As Boolean = False
         Public Shared Config_Z_EmComando As Boolean = False
