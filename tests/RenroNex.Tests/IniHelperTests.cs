@@ -3,6 +3,9 @@ using System.IO;
 using RenroNex.Helpers;
 using Xunit;
 
+// the INI test changes the process's working folder, which the other test classes share
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
 namespace RenroNex.Tests
 {
     public class IniHelperTests
