@@ -79,7 +79,7 @@ Partial Public Class FRM_Configuracoes_Comandas
         Try
             ' A zero SelectedValue loads no picture and leaves the previous one shown.
             If CbPadraoImpressora.SelectedValue <> 0 Then
-                PictureBox2.Image = CarregaImpressora(banco(CbPadraoImpressora.Text, 0, False))
+                PictureBox2.Image = CarregaImpressora(Texto.banco(CbPadraoImpressora.Text, 0, False))
 
                 ' Only a choice the user makes is remembered. Programmatic changes, including the
                 ' ones Ajusta_impressora_ETH makes, leave ModeloPadraoAnterior alone so it can be
@@ -99,7 +99,7 @@ Partial Public Class FRM_Configuracoes_Comandas
             ' Same rule as the default printer: a zero value loads no picture, and only a user
             ' choice updates ModeloAuxiliarAnterior.
             If CbAuxiliarImpressora.SelectedValue <> 0 Then
-                PictureBox3.Image = CarregaImpressora(banco(CbAuxiliarImpressora.Text, 0, False))
+                PictureBox3.Image = CarregaImpressora(Texto.banco(CbAuxiliarImpressora.Text, 0, False))
                 If CbAuxiliarImpressora.Focused Then
                     ModeloAuxiliarAnterior = CbAuxiliarImpressora.SelectedIndex
                 End If
@@ -344,7 +344,7 @@ Partial Public Class FRM_Configuracoes_Comandas
         Dim Produtos_select As DataTable
 
 
-        Produtos_select = ComCLS.GetDataTable(redeConfig, "Execute Impressoras_Select_Nome " & banco(p1, 0, False), True)
+        Produtos_select = ComCLS.GetDataTable(redeConfig, "Execute Impressoras_Select_Nome " & Texto.banco(p1, 0, False), True)
         soma = Produtos_select.Rows.Count
         If soma > 0 Then
             If Produtos_select.Rows(soma - 1)("Foto") IsNot DBNull.Value Then

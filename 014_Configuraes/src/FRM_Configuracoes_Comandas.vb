@@ -88,8 +88,8 @@ Partial Public Class FRM_Configuracoes_Comandas
 
             ' The images are fetched after ComandoPreencheIMP, so they match the models just
             ' loaded from the INI.
-            Me.PictureBox2.Image = CarregaImpressora(banco(CbPadraoImpressora.Text))
-            Me.PictureBox3.Image = CarregaImpressora(banco(CbAuxiliarImpressora.Text))
+            Me.PictureBox2.Image = CarregaImpressora(Texto.banco(CbPadraoImpressora.Text))
+            Me.PictureBox3.Image = CarregaImpressora(Texto.banco(CbAuxiliarImpressora.Text))
 
             LimpaeFoco(cbSetor)
             tbControl.SelectedTabPageIndex = 0
@@ -106,7 +106,7 @@ Partial Public Class FRM_Configuracoes_Comandas
 
         Try
             ' RF.ini is generated here only when it does not exist yet.
-            If File.Exists("C:\Ms\Misterchefnet\RF.ini") = False Then
+            If IO.File.Exists("C:\Ms\Misterchefnet\RF.ini") = False Then
                 ComCLS.GerarRFINI()
             End If
 
@@ -399,7 +399,7 @@ Partial Public Class FRM_Configuracoes_Comandas
         Try
             Dim FS As New FileStream(CaminhoImagem, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read)
             Dim SR As System.IO.StreamReader = New StreamReader(FS)
-            Dim cn As New SqlConnection(Config.ConexaoDados())
+            Dim cn As New SqlConnection(Config.ConexaoDados)
             Dim cm As New SqlCommand("Update ImpressorasCodigos set Foto=@Foto Where [Código Impressora]=@Codigo", cn)
             ' The buffer is sized to the whole file: a 2048-byte file gives ImageData(2047), 2048
             ' bytes.

@@ -751,9 +751,9 @@ saltaCopiaCliente:
               ' Otherwise ConfiguracaoIniInsert records the same section, key, value and target
               ' file through redeConfig, stamped with the save time. Every INI write below uses
               ' the same split.
-              Gravar("Rede GECF", "Servidor", txtPerifericos_Servidor_GECF.Text, file)
+              ConfigFile.Gravar("Rede GECF", "Servidor", txtPerifericos_Servidor_GECF.Text, ConfigFile.file)
             Else
-              If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "Rede GECF", "Servidor", txtPerifericos_Servidor_GECF.Text, file) Then
+              If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "Rede GECF", "Servidor", txtPerifericos_Servidor_GECF.Text, ConfigFile.file) Then
                 MsgBox("Erro ao gravar configuração [Porta ECF]", MsgBoxStyle.Critical, "Configurações")
                 Exit Function
               End If
@@ -815,7 +815,7 @@ saltaCopiaCliente:
         If Not InStr(cbPerifericos_Modelo_ECF.Text, "BEMATECH") = 0 Then
           'Grava no Bema.ini se for Bematech
           If MinhaConfiguracao() Then
-            Gravar("Sistema", "Porta", cbPerifericos_Serial_ECF.Text, ClasseFuncoesGerais.ConfigDiretorioSistemaWindows & "BemaFI32.ini")
+            ConfigFile.Gravar("Sistema", "Porta", cbPerifericos_Serial_ECF.Text, ClasseFuncoesGerais.ConfigDiretorioSistemaWindows & "BemaFI32.ini")
           Else
             If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "Sistema", "Porta", cbPerifericos_Serial_ECF.Text, ClasseFuncoesGerais.ConfigDiretorioSistemaWindows & "BemaFI32.ini") Then
               MsgBox("Erro ao gravar configuração [Porta ECF]", MsgBoxStyle.Critical, "Configurações")
@@ -824,7 +824,7 @@ saltaCopiaCliente:
           End If
           If cbPerifericos_Modelo_ECF.Text <> "BEMATECH MP2000" And cbPerifericos_Modelo_ECF.Text <> "BEMATECH MP25" And cbPerifericos_Modelo_ECF.Text <> "BEMATECH MP4200" Then
             If MinhaConfiguracao() Then
-              Gravar("MFD", "Impressora", "0", ClasseFuncoesGerais.ConfigDiretorioSistemaWindows & "BemaFI32.ini")
+              ConfigFile.Gravar("MFD", "Impressora", "0", ClasseFuncoesGerais.ConfigDiretorioSistemaWindows & "BemaFI32.ini")
             Else
               If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "MFD", "Impressora", "0", ClasseFuncoesGerais.ConfigDiretorioSistemaWindows & "BemaFI32.ini") Then
                 MsgBox("Erro ao gravar configuração [MFD]", MsgBoxStyle.Critical, "Configurações")
@@ -833,7 +833,7 @@ saltaCopiaCliente:
             End If
           Else
             If MinhaConfiguracao() Then
-              Gravar("MFD", "Impressora", "1", ClasseFuncoesGerais.ConfigDiretorioSistemaWindows & "BemaFI32.ini")
+              ConfigFile.Gravar("MFD", "Impressora", "1", ClasseFuncoesGerais.ConfigDiretorioSistemaWindows & "BemaFI32.ini")
             Else
               If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "MFD", "Impressora", "1", ClasseFuncoesGerais.ConfigDiretorioSistemaWindows & "BemaFI32.ini") Then
                 MsgBox("Erro ao gravar configuração [MFD]", MsgBoxStyle.Critical, "Configurações")
@@ -847,7 +847,7 @@ saltaCopiaCliente:
         If InStr(cbPerifericos_Modelo_ECF.Text, "ELGIN LOGGER") <> 0 Then
           'Grava no Elgin.ini se for Elgin
           If MinhaConfiguracao() Then
-            Gravar("Sistema", "Porta", cbPerifericos_Serial_ECF.Text, "C:\Ms\MisterChefNet\Elgin.ini")
+            ConfigFile.Gravar("Sistema", "Porta", cbPerifericos_Serial_ECF.Text, "C:\Ms\MisterChefNet\Elgin.ini")
           Else
             If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "Sistema", "Porta", cbPerifericos_Serial_ECF.Text, "C:\Ms\MisterChefNet\Elgin.ini") Then
               MsgBox("Erro ao gravar configuração [Porta ECF]", MsgBoxStyle.Critical, "Configurações")
@@ -859,27 +859,27 @@ saltaCopiaCliente:
         'Grava Vias e caminho Caminho antes do Update para que depois do mesmo possamos gravar o ini na ordem correta, com o Update os
         'clientes perderiam as propriedades de vendas ALTERAEXTREMAMENTE sempre comentar para fazer alterações futuras
         If MinhaConfiguracao() Then
-          Gravar("TEF Padrao", "Caminho", txtPerifericos_Caminho_TEF_Discado.Text, file)
+          ConfigFile.Gravar("TEF Padrao", "Caminho", txtPerifericos_Caminho_TEF_Discado.Text, ConfigFile.file)
         Else
-          If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "TEF Padrao", "Caminho", txtPerifericos_Caminho_TEF_Discado.Text, file) Then
+          If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "TEF Padrao", "Caminho", txtPerifericos_Caminho_TEF_Discado.Text, ConfigFile.file) Then
             MsgBox("Erro ao gravar configuração [Caminho TEF]", MsgBoxStyle.Critical, "Configurações")
             Exit Function
           End If
         End If
 
         If MinhaConfiguracao() Then
-          Gravar("TEF Hipercard", "Caminho", txtPerifericos_Caminho_TEF_Hipercard.Text, file)
+          ConfigFile.Gravar("TEF Hipercard", "Caminho", txtPerifericos_Caminho_TEF_Hipercard.Text, ConfigFile.file)
         Else
-          If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "TEF Hipercard", "Caminho", txtPerifericos_Caminho_TEF_Hipercard.Text, file) Then
+          If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "TEF Hipercard", "Caminho", txtPerifericos_Caminho_TEF_Hipercard.Text, ConfigFile.file) Then
             MsgBox("Erro ao gravar configuração [Caminho TEF]", MsgBoxStyle.Critical, "Configurações")
             Exit Function
           End If
         End If
 
         If MinhaConfiguracao() Then
-          Gravar("TEF Padrao", "Vias", txtPerifericos_Vias_TEF.Text, file)
+          ConfigFile.Gravar("TEF Padrao", "Vias", txtPerifericos_Vias_TEF.Text, ConfigFile.file)
         Else
-          If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "TEF Padrao", "Vias", txtPerifericos_Vias_TEF.Text, file) Then
+          If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "TEF Padrao", "Vias", txtPerifericos_Vias_TEF.Text, ConfigFile.file) Then
             MsgBox("Erro ao gravar configuração [Vias TEF]", MsgBoxStyle.Critical, "Configurações")
             Exit Function
           End If
@@ -887,9 +887,9 @@ saltaCopiaCliente:
 
         ' Both TEF sections get the same number of copies.
         If MinhaConfiguracao() Then
-          Gravar("TEF Hipercard", "Vias", txtPerifericos_Vias_TEF.Text, file)
+          ConfigFile.Gravar("TEF Hipercard", "Vias", txtPerifericos_Vias_TEF.Text, ConfigFile.file)
         Else
-          If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "TEF Hipercard", "Vias", txtPerifericos_Vias_TEF.Text, file) Then
+          If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "TEF Hipercard", "Vias", txtPerifericos_Vias_TEF.Text, ConfigFile.file) Then
             MsgBox("Erro ao gravar configuração [Vias TEF]", MsgBoxStyle.Critical, "Configurações")
             Exit Function
           End If
@@ -1035,18 +1035,18 @@ saltaCopiaCliente:
       'grava em config.dat para poder alterar vari·vel de zerar cupom sem fechar o sistema
       If chkCaixa_Zera_Cupom.Checked Then
         If MinhaConfiguracao() Then
-          Gravar("Caixa", "Zerar Cupom", "1", file)
+          ConfigFile.Gravar("Caixa", "Zerar Cupom", "1", ConfigFile.file)
         Else
-          If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "Caixa", "Zerar Cupom", "1", file) Then
+          If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "Caixa", "Zerar Cupom", "1", ConfigFile.file) Then
             MsgBox("Erro ao gravar configuração [Zerar Cupom]", MsgBoxStyle.Critical, "Configurações")
             Exit Function
           End If
         End If
       Else
         If MinhaConfiguracao() Then
-          Gravar("Caixa", "Zerar Cupom", "0", file)
+          ConfigFile.Gravar("Caixa", "Zerar Cupom", "0", ConfigFile.file)
         Else
-          If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "Caixa", "Zerar Cupom", "0", file) Then
+          If Not ComCLS.ConfiguracaoIniInsert(redeConfig, data, "Caixa", "Zerar Cupom", "0", ConfigFile.file) Then
             MsgBox("Erro ao gravar configuração [Zerar Cupom]", MsgBoxStyle.Critical, "Configurações")
             Exit Function
           End If
@@ -1109,14 +1109,14 @@ saltaCopiaCliente:
       If MinhaConfiguracao() Then
         'Verifica se eh configuração normal, senão insere ela dentro da tabela de outras configurações
         If txtRede_Servidor.Text <> "" Then
-          Gravar("Rede", "Servidor", txtRede_Servidor.Text, file)
+          ConfigFile.Gravar("Rede", "Servidor", txtRede_Servidor.Text, ConfigFile.file)
         Else
           MsgBox("O nome do servidor não pode ficar em branco !", MsgBoxStyle.Exclamation, Config.paf_nome)
           Exit Function
         End If
 
         If txtRede_Servidor_Local.Text <> "" Then
-          Gravar("Rede Local", "Servidor", txtRede_Servidor_Local.Text, file)
+          ConfigFile.Gravar("Rede Local", "Servidor", txtRede_Servidor_Local.Text, ConfigFile.file)
         Else
           MsgBox("O nome do servidor local não pode ficar em branco !", MsgBoxStyle.Exclamation, Config.paf_nome)
           Exit Function
@@ -1147,7 +1147,7 @@ saltaCopiaCliente:
 
       If MinhaConfiguracao() Then
         ' Only when MinhaConfiguracao() is true is the store code also written to the local file.
-        Gravar("Dados do Cliente", "Loja", txtLoja.Text, file)
+        ConfigFile.Gravar("Dados do Cliente", "Loja", txtLoja.Text, ConfigFile.file)
       End If
 
       'Grava Multilojas
@@ -1310,7 +1310,7 @@ saltaCopiaCliente:
           Exit Function
         End If
 
-        Gravar("NFE", "Habilitado", chkNFe_Habilitado.Checked.banco, file)
+        ConfigFile.Gravar("NFE", "Habilitado", chkNFe_Habilitado.Checked.banco, ConfigFile.file)
 
         ' With no WHERE clause every row of [NFe] is updated.
         comando = "UPDATE [NFe]"

@@ -103,7 +103,7 @@ Partial Public Class FRM_Configuracoes_Geral
                 Exit Sub
             End If
 
-            If Not ComECF.LeituraXECF(cbPerifericos_Modelo_ECF.Text, False) Then
+            If Not ComECF.LeituraXECF(cbPerifericos_Modelo_ECF.Text, False, Config.Config_Perifericos_Serie_ECF, ComCLS.comTempECF, Config.ConfigEstado) Then
                 MsgBox("Erro ao testar Leitura X!", MsgBoxStyle.Critical, paf_nome)
                 Exit Sub
             End If

@@ -366,7 +366,7 @@ Partial Public Class FRM_Configuracoes_Geral
                                    Util.Texto.banco(cboProtocoloTef.Text, 0, False),
                                    Util.Booleano.banco(chkTEF_HabilitarCieloPremia.Checked),
                                    Util.Booleano.banco(chkTEF_PermitirCréditoParcelado.Checked))
-            If BancoDados.Util.DBUtil.QueryExecuteBD(redeConfig, strSql, False, True, False) Then
+            If ClassesMisterChefNet.BancoDados.Util.DBUtil.QueryExecuteBD(redeConfig, strSql, False, True, False) Then
                 ' The clisitef.ini files are written only when the saved record has Id 1. A newly
                 ' added terminal is saved with Id 0 (cleared by LimparConfiguracaoTef), so saving
                 ' it leaves the ini files untouched.
@@ -423,9 +423,9 @@ Partial Public Class FRM_Configuracoes_Geral
     End Sub
 
     Private Function ProcuraArquivoAuttar() As String
-        If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Auttar\CTFClient\bin\configCTFClient.xml") Then
+        If IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Auttar\CTFClient\bin\configCTFClient.xml") Then
             arqAuttar = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Auttar\CTFClient\bin\configCTFClient.xml"
-        ElseIf File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) & "\Auttar\CTFClient\bin\configCTFClient.xml") Then
+        ElseIf IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) & "\Auttar\CTFClient\bin\configCTFClient.xml") Then
             arqAuttar = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) & "\Auttar\CTFClient\bin\configCTFClient.xml"
         Else
             MsgBox("Não foi encontrado o arquivo de configuração para o Auttar.", MsgBoxStyle.Information)

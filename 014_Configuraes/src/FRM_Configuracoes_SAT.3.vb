@@ -30,7 +30,7 @@ Partial Public Class FRM_Configuracoes_SAT
     Private Sub CarregarConfiguracoesSat()
 
         Try
-            LerConfiguracoesSat(Config.ConexaoDadosLocal, Config.LeDadoArquivoIni("IMPRESSORA CAIXA", "Modelo", "MECAF 402", "C:\ms\misterchefnet\misterchefnet.ini"))
+            ComCLS.LerConfiguracoesSat(Config.ConexaoDadosLocal, Config.LeDadoArquivoIni("IMPRESSORA CAIXA", "Modelo", "MECAF 402", "C:\ms\misterchefnet\misterchefnet.ini"))
 
 
             cbModeloSat.Text = Config.ConfiguracoesSat.Modelo.Modelo
@@ -90,14 +90,14 @@ Partial Public Class FRM_Configuracoes_SAT
             cbModeloSat.Items.Clear()
 
             Dim comando = "SELECT * FROM [ModelosSAT] ORDER BY [CodigoModelo]"
-            Dim dt = GetDataTable(Config.ConexaoDadosLocal, comando, True)
+            Dim dt = ComCLS.GetDataTable(Config.ConexaoDadosLocal, comando, True)
 
             Dim l = New List(Of ModeloSat)
 
             For Each dr As DataRow In dt.Rows
 
                 Dim m As New ModeloSat
-                m.CodigoModelo = C_intCampo(dr("CodigoModelo").ToString())
+                m.CodigoModelo = ComCLS.C_intCampo(dr("CodigoModelo").ToString())
                 m.Modelo = dr("Modelo").ToString()
                 m.NomeDLL = dr("NomeDLL").ToString()
                 m.ArquivoConfig = dr("ArquivoConfig").ToString()
@@ -185,7 +185,7 @@ Partial Public Class FRM_Configuracoes_SAT
                                                   Booleano.banco(chkExibirLogomarca.Checked),
                                                   Texto.banco(txtCaminhoBackupExtratos.Text, 3, False),
                                                   Booleano.banco(chkApresentarTextoLeiOlhoNoImposto.Checked),
-                                                  Texto.banco(CriptografaMisterChef(Trim(txtCodigoAtivacao.Text), True), 3, False),
+                                                  Texto.banco(ComSEG.CriptografaMisterChef(Trim(txtCodigoAtivacao.Text), True), 3, False),
                                                   Booleano.banco(chkPerguntarImpressoReduzido.Checked),
                                                   Texto.banco(txtCaminhoRetorno.Text, 3, False),
                                                   Booleano.banco(chkAmbienteHomologacao.Checked),
@@ -249,7 +249,7 @@ Partial Public Class FRM_Configuracoes_SAT
                                     Texto.banco(cbTipoDeInterfaceDeRede.Text, 3, False),
                                     Texto.banco(txtNomeDaRedeSemFio.Text, 3, False),
                                     Texto.banco(cbSeguranca.Text, 3, False),
-                                    Texto.banco(CriptografaMisterChef(txtSenha.Text, True), 3, False),
+                                    Texto.banco(ComSEG.CriptografaMisterChef(txtSenha.Text, True), 3, False),
                                     Texto.banco(cbTipoDaLan.Text, 3, False),
                                     Texto.banco(txtIP.Text, 3, False),
                                     Texto.banco(txtMascara.Text, 3, False),
@@ -303,7 +303,7 @@ Partial Public Class FRM_Configuracoes_SAT
     ''' </summary>
     Private Sub gravarCodigoAtivacao()
         Dim cmdCodigoAtivacao As String = String.Format("UPDATE [ConfiguracoesSat] SET [CodigoAtivacao] = {0}",
-                                  Texto.banco(CriptografaMisterChef(Trim(txtCodigoAtivacao_AtivarSAT.Text), True), 3, False))
+                                  Texto.banco(ComSEG.CriptografaMisterChef(Trim(txtCodigoAtivacao_AtivarSAT.Text), True), 3, False))
 
         DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, cmdCodigoAtivacao, Config.TemWEB, True, False)
         ' Memory and the other two code fields are updated whatever the database call returned.

@@ -75,7 +75,7 @@ Partial Public Class FRM_Configuracoes_Terminais
     Private Sub MostrarImagem(ByRef img As PictureBox, ByVal arquivo As String)
         ' A missing file clears the picture instead of throwing. Image.FromFile keeps the file
         ' open until the image is disposed.
-        If File.Exists(arquivo) Then
+        If IO.File.Exists(arquivo) Then
             img.Image = Image.FromFile(arquivo)
         Else
             img.Image = Nothing
@@ -248,7 +248,7 @@ Partial Public Class FRM_Configuracoes_Terminais
     Private Sub CarregaBoxTRM()
         Try
             ' The file is generated only when it is missing, before its sections are read.
-            If File.Exists(ConfigIniPadrao) = False Then
+            If IO.File.Exists(ConfigIniPadrao) = False Then
                 ComCLS.GerarTerminailIni(32)
             End If
             Dim dtbValores As New ArrayList

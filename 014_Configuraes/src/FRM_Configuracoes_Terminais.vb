@@ -38,13 +38,6 @@ Partial Public Class FRM_Configuracoes_Terminais
     Friend WithEvents btnFim As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnMenuConfigPadrao As DevExpress.XtraBars.BarButtonItem
 
-    ''' <summary>
-    ''' Absolute path fixed at compile time, so this form always reads the terminal settings from
-    ''' this one folder on drive C. Moving the file means changing this constant and rebuilding, and
-    ''' the folder must exist on each machine that opens this screen.
-    ''' </summary>
-    Const ConfigIniPadrao As String = "C:\ms\sellerionet\Terminais.ini"
-
 #End Region
 
     Friend WithEvents picImagemPadrao As System.Windows.Forms.PictureBox

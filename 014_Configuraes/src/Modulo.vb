@@ -234,12 +234,12 @@ Module Modulo
 
             ' Licence strings shorter than 1790 characters always get the default phrase.
             If retorno.Length < 1790 Then
-                ConfigFraseRevenda = "SELLERIO " & TelefoneSellerioDivulgacao
+                ConfigFraseRevenda = "SELLERIO " & TelefoneMisterchefDivulgacao
             Else
                 If Mid(retorno, 1821, 40).Trim <> "" Then
                     ConfigFraseRevenda = Microsoft.VisualBasic.Left(Mid(retorno, 1821, 40).Trim, 40)
                 Else
-                    ConfigFraseRevenda = "SELLERIO " & TelefoneSellerioDivulgacao
+                    ConfigFraseRevenda = "SELLERIO " & TelefoneMisterchefDivulgacao
                 End If
             End If
 
@@ -284,7 +284,7 @@ Module Modulo
     ''' Modelo is upper-cased, so every Case label must be written in upper case. An unlisted model
     ''' does nothing and still returns True. Porta falls back to LPT1 when the INI has no value.
     ''' </summary>
-    Public Function abreGaveta(ByVal Modelo As String, ByVal Impresso As Boolean) As Boolean
+    Public Function abreGaveta(ByVal Modelo As String, Optional ByVal Impresso As Boolean = False) As Boolean
         Try
 
 
@@ -350,7 +350,7 @@ Module Modulo
     ''' <summary>
     ''' Objeto is late-bound and must have text, Enabled and focus members.
     ''' </summary>
-    Public Sub LimpaeFoco(ByVal Objeto As Object, ByVal Limpa As Boolean)
+    Public Sub LimpaeFoco(ByVal Objeto As Object, Optional ByVal Limpa As Boolean = False)
         Try
             If Limpa Then
                 Objeto.text = ""

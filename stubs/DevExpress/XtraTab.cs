@@ -60,6 +60,8 @@ namespace DevExpress.XtraTab
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public string PaintStyleName { get; set; } = "";
         public DevExpress.XtraEditors.Controls.BorderStyles BorderStyle { get; set; }
+        // the control's inner padding (TabControl's own Padding is the tabs' text margin, a Point)
+        public new Padding Padding { get => ((Control)this).Padding; set => ((Control)this).Padding = value; }
         public event TabPageChangedEventHandler SelectedPageChanged;
         public new event TabPageEventHandler Selected;
         public XtraTabPage SelectedTabPage { get => SelectedTab as XtraTabPage; set => SelectedTab = value; }

@@ -55,6 +55,7 @@ Public Class ConteudoEmail
 
     Public Enum TipoEmailEnum
         Orcamento = 1
+        Aniversario = 2
     End Enum
 
 End Class
