@@ -1,8 +1,9 @@
-// Stands in for SQL Server's sessions: the TCP listener on 127.0.0.1:1433, PRELOGIN (no
-// encryption), LOGIN7 (any user and password; the database asked for must exist), and the SQL
-// batch, RPC and transaction-manager requests of one connection, run through an Executor on one
-// MariaDB connection.
+// Stands in for SQL Server's sessions: the TCP listener on 127.0.0.1:1433 (and on this machine's
+// own addresses), PRELOGIN (no encryption), LOGIN7 (any user and password; the database asked for
+// must exist), and the SQL batch, RPC and transaction-manager requests of one connection, run
+// through an Executor on one MariaDB connection.
 using System.Net;
+using System.Net.NetworkInformation;
 using System.Net.Sockets;
 using System.Text;
 using MySqlConnector;
@@ -27,6 +28,12 @@ static class Servidor
         // "localhost" may resolve to ::1 first
         try { var l6 = new TcpListener(IPAddress.IPv6Loopback, porta); l6.Start(100); new Thread(() => Aceitar(l6)) { IsBackground = true }.Start(); }
         catch (SocketException) { }
+        // and on this machine's own network addresses: the programs also name a PC's server by the
+        // PC's name (the settings program, 014), which Mono resolves to those addresses
+        foreach (var a in NetworkInterface.GetAllNetworkInterfaces().SelectMany(n => n.GetIPProperties().UnicastAddresses)
+                     .Select(u => u.Address).Where(a => a.AddressFamily == AddressFamily.InterNetwork && !IPAddress.IsLoopback(a)))
+            try { var la = new TcpListener(a, porta); la.Start(100); new Thread(() => Aceitar(la)) { IsBackground = true }.Start(); }
+            catch (SocketException) { }
         Console.WriteLine($"SQL Server stand-in on 127.0.0.1:{porta}, MariaDB at {Socket}");
         Aceitar(l);
     }
