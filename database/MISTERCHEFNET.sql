@@ -1145,7 +1145,7 @@ CREATE TABLE [Configurações Balcao] (
 [Imprimir Todos Produtos no Relançamento] bit NULL DEFAULT 0,
 [MotivoCancelamentoTouchScreen] varchar(255) NULL,
 [Não Usar Observação em Touch] bit NULL DEFAULT 0,
-[Palavra Chave Ticket 1 a 1] decimal(18,4) NULL DEFAULT 0,
+[Palavra Chave Ticket 1 a 1] varchar(100) NULL,
 [Pedir Senha Cancelamentos F8 Balcão] bit NULL DEFAULT 0,
 [Pedir Senha Cancelamentos F9 Balcão] bit NULL DEFAULT 0,
 [PedirAtendenteAgente] bit NULL DEFAULT 0,
@@ -1625,7 +1625,7 @@ CREATE TABLE [Configurações Multilojas] (
 [Cadastro Produtos Não Importar Promoções] int NULL DEFAULT 0,
 [Cadastro Produtos Não Importar Tributos] decimal(18,4) NULL DEFAULT 0,
 [EmailNotificacao] varchar(255) NULL,
-[EmailNotificacaoPorta] int NULL DEFAULT 0,
+[EmailNotificacaoPorta] varchar(10) NULL,
 [EmailNotificacaoRemetente] varchar(255) NULL,
 [EmailNotificacaoSSL] varchar(255) NULL,
 [EmailNotificacaoSenha] varchar(255) NULL,
@@ -1678,9 +1678,9 @@ CREATE TABLE [Configurações Periféricos] (
 [Balança Bits de Parada] varchar(100) NULL,
 [Balança Bits por Segundo] varchar(100) NULL,
 [Balança Paridade] varchar(100) NULL,
-[Balança Porta Serial] int NULL DEFAULT 0,
+[Balança Porta Serial] varchar(10) NULL,
 [CaminhoArquivoIntegracaoCatraca] text NULL,
-[CodigoEmpresaTEF] int NULL DEFAULT 0,
+[CodigoEmpresaTEF] varchar(100) NULL,
 [Controle Abertura Gaveta] int NULL DEFAULT 0,
 [Dividir Vários Cupons Para Cartão Crédito] varchar(100) NULL,
 [ECF Restaurante] varchar(100) NULL,
@@ -1803,7 +1803,7 @@ CREATE TABLE [ConfiguracoesFidelidadeWEB] (
 GO
 CREATE TABLE [ConfiguracoesSat] (
 [ImagemLogomarca] varchar(100) NULL,
-[CodigoAtivacao] int NULL DEFAULT 0,
+[CodigoAtivacao] varchar(100) NULL,
 [AssinaturaDigitalCNPJ] varchar(20) NULL,
 [SSID] int NULL DEFAULT 0,
 [codigo] float NULL DEFAULT 0,
@@ -1818,7 +1818,7 @@ CREATE TABLE [ConfiguracoesSat] (
 [proxy_user] varchar(100) NULL,
 [seg] varchar(100) NULL,
 [tipoInter] int NULL DEFAULT 0,
-[tipoLan] int NULL DEFAULT 0,
+[tipoLan] varchar(50) NULL,
 [AmbienteTestes] bit NULL DEFAULT 0,
 [ApresentarTextoLeiOlhoNoImposto] bit NULL DEFAULT 0,
 [ArquivoConfig] text NULL,
@@ -1846,8 +1846,8 @@ CREATE TABLE [ConfiguracoesSat] (
 [ProxyUsuario] varchar(100) NULL,
 [Seguranca] varchar(100) NULL,
 [Senha] varchar(100) NULL,
-[TipoInterfaceRede] int NULL DEFAULT 0,
-[VersaoLayout] int NULL DEFAULT 0
+[TipoInterfaceRede] varchar(50) NULL,
+[VersaoLayout] varchar(10) NULL
 )
 GO
 CREATE TABLE [ConfiguracoesSocioTorcedor] (
@@ -7296,7 +7296,7 @@ CREATE PROCEDURE [Configuracao_Balcao_Update]
 @Balcao_Nao_Usar_Observacoes varchar(255) = NULL,
 @Imprimir_Todos_Produtos_no_Relançamento bit = NULL,
 @Imprimir_Conferência_de_Produtos_ao_Suspender_Balcão bit = NULL,
-@Palavra_Chave_Ticket_1_a_1 decimal(18,4) = NULL,
+@Palavra_Chave_Ticket_1_a_1 varchar(255) = NULL,
 @Bloquear_Pedido_Pendente varchar(255) = NULL,
 @Digitacao_por_Codigo_no_Touch int = NULL,
 @Imprimir_Copa4_Balcão bit = NULL,
@@ -7435,10 +7435,10 @@ UPDATE [Configurações Fechamento Caixa] SET [Manter Vendas Local] = @Manter_Ve
 GO
 CREATE PROCEDURE [Configuracao_Cartao_Update]
 @Cobrar_Consumação bit = NULL,
-@Valor_Consumação_Homem decimal(18,4) = NULL,
-@Valor_Consumação_Mulher decimal(18,4) = NULL,
+@Valor_Consumação_Homem varchar(255) = NULL,
+@Valor_Consumação_Mulher varchar(255) = NULL,
 @Cartao_Limite varchar(255) = NULL,
-@Valor_Limite_Homem decimal(18,4) = NULL,
+@Valor_Limite_Homem varchar(255) = NULL,
 @p6 decimal(18,4) = NULL,
 @Cadastro_de_Portaria int = NULL,
 @Necessário_Gerar_Cartões varchar(255) = NULL,
@@ -7472,7 +7472,7 @@ CREATE PROCEDURE [Configuracao_Cartao_Update]
 @Happy_Hour_Ativado varchar(255) = NULL,
 @Controle_de_Menor_Idade int = NULL
 AS
-UPDATE [Configurações Cartão] SET [Cobrar Consumação] = @Cobrar_Consumação, [Valor Consumação Homem] = @Valor_Consumação_Homem, [Valor Consumação Mulher] = @Valor_Consumação_Mulher, [Valor Limite Homem] = @Valor_Limite_Homem, [Cadastro de Portaria] = @Cadastro_de_Portaria, [Necessário Gerar Cartões] = @Necessário_Gerar_Cartões, [Ingresso Obrigatório Portaria] = @Ingresso_Obrigatório_Portaria, [Gerar Cartão Automático] = @Gerar_Cartão_Automático, [Liberar Micro Terminal] = @Liberar_Micro_Terminal, [Exibir Nomes Recebimento] = @Exibir_Nomes_Recebimento, [Bloquear Cartão Após Venda] = @Bloquear_Cartão_Após_Venda, [Cadastrar Mala Direta] = @Cadastrar_Mala_Direta, [Não Cobrar Serviço Abaixo Consumação] = @Não_Cobrar_Serviço_Abaixo_Consumação, [Não Exibir Total Cartão] = @Não_Exibir_Total_Cartão, [Entrar Mapa Sem Perguntar] = @Entrar_Mapa_Sem_Perguntar, [Entregar na Mesa] = @Entregar_na_Mesa, [Happy Hour Inicio] = @Happy_Hour_Inicio, [Happy Hour Fim] = @Happy_Hour_Fim, [Consumação Individual por Cartão] = @Consumação_Individual_por_Cartão, [Foto Portaria] = @Foto_Portaria, [Enter Para Agrupamento] = @Enter_Para_Agrupamento, [Imprimir Free Pass] = @Imprimir_Free_Pass, [Palavra Chave Free Pass] = @Palavra_Chave_Free_Pass, [RG Obrigatório Portaria] = @RG_Obrigatório_Portaria, [Cobrar Serviço Sobre Consumação Mínima] = @Cobrar_Serviço_Sobre_Consumação_Mínima, [Imprimir Nome Cliente no Ponto Produção] = @Imprimir_Nome_Cliente_no_Ponto_Produção, [Cartão Pré Pago] = @Cartão_Pré_Pago, [Limpar Cadastro Portaria no Abatimento Pré Pago] = @Limpar_Cadastro_Portaria_no_Abatimento_Pré_Pago, [Imprimir Conferência no Recebimento Pré Pago] = @Imprimir_Conferência_no_Recebimento_Pré_Pago, [Busca Por Telefone na Portaria] = @Busca_Por_Telefone_na_Portaria, [Happy Hour Ativado] = @Happy_Hour_Ativado WHERE [Controle de Menor Idade] = @Controle_de_Menor_Idade
+UPDATE [Configurações Cartão] SET [Cobrar Consumação] = @Cobrar_Consumação, [Valor Consumação Homem] = CAST(NULLIF(REPLACE(@Valor_Consumação_Homem, ',', '.'), '') AS decimal(18,4)), [Valor Consumação Mulher] = CAST(NULLIF(REPLACE(@Valor_Consumação_Mulher, ',', '.'), '') AS decimal(18,4)), [Valor Limite Homem] = CAST(NULLIF(REPLACE(@Valor_Limite_Homem, ',', '.'), '') AS decimal(18,4)), [Cadastro de Portaria] = @Cadastro_de_Portaria, [Necessário Gerar Cartões] = @Necessário_Gerar_Cartões, [Ingresso Obrigatório Portaria] = @Ingresso_Obrigatório_Portaria, [Gerar Cartão Automático] = @Gerar_Cartão_Automático, [Liberar Micro Terminal] = @Liberar_Micro_Terminal, [Exibir Nomes Recebimento] = @Exibir_Nomes_Recebimento, [Bloquear Cartão Após Venda] = @Bloquear_Cartão_Após_Venda, [Cadastrar Mala Direta] = @Cadastrar_Mala_Direta, [Não Cobrar Serviço Abaixo Consumação] = @Não_Cobrar_Serviço_Abaixo_Consumação, [Não Exibir Total Cartão] = @Não_Exibir_Total_Cartão, [Entrar Mapa Sem Perguntar] = @Entrar_Mapa_Sem_Perguntar, [Entregar na Mesa] = @Entregar_na_Mesa, [Happy Hour Inicio] = @Happy_Hour_Inicio, [Happy Hour Fim] = @Happy_Hour_Fim, [Consumação Individual por Cartão] = @Consumação_Individual_por_Cartão, [Foto Portaria] = @Foto_Portaria, [Enter Para Agrupamento] = @Enter_Para_Agrupamento, [Imprimir Free Pass] = @Imprimir_Free_Pass, [Palavra Chave Free Pass] = @Palavra_Chave_Free_Pass, [RG Obrigatório Portaria] = @RG_Obrigatório_Portaria, [Cobrar Serviço Sobre Consumação Mínima] = @Cobrar_Serviço_Sobre_Consumação_Mínima, [Imprimir Nome Cliente no Ponto Produção] = @Imprimir_Nome_Cliente_no_Ponto_Produção, [Cartão Pré Pago] = @Cartão_Pré_Pago, [Limpar Cadastro Portaria no Abatimento Pré Pago] = @Limpar_Cadastro_Portaria_no_Abatimento_Pré_Pago, [Imprimir Conferência no Recebimento Pré Pago] = @Imprimir_Conferência_no_Recebimento_Pré_Pago, [Busca Por Telefone na Portaria] = @Busca_Por_Telefone_na_Portaria, [Happy Hour Ativado] = @Happy_Hour_Ativado WHERE [Controle de Menor Idade] = @Controle_de_Menor_Idade
 GO
 CREATE PROCEDURE [Configuracao_Compras_Update]
 @Compras_Endereco_Email varchar(255) = NULL,
@@ -7502,8 +7502,8 @@ CREATE PROCEDURE [Configuracao_Contas_Update]
 @Conta_Imprimir_Total_Pessoa varchar(255) = NULL,
 @Número_Pessoas_Padrão_Conta int = NULL,
 @Contra_Vale_Obrigatório varchar(255) = NULL,
-@Valor_Mínimo_Contra_Vale decimal(18,4) = NULL,
-@Máximo_Valor_Repique decimal(18,4) = NULL,
+@Valor_Mínimo_Contra_Vale varchar(255) = NULL,
+@Máximo_Valor_Repique varchar(255) = NULL,
 @Conta_Msg_Promocional1 varchar(255) = NULL,
 @Conta_Msg_Promocional2 varchar(255) = NULL,
 @Conta_Msg_Promocional3 varchar(255) = NULL,
@@ -7525,11 +7525,11 @@ CREATE PROCEDURE [Configuracao_Contas_Update]
 @TelProcon varchar(255) = NULL,
 @TelAlerj varchar(255) = NULL,
 @PerguntarDesejaImprimirProdutosPontoProducao varchar(255) = NULL,
-@ImprimeHoraConferenciaProduto datetime = NULL,
+@ImprimeHoraConferenciaProduto bit = NULL,
 @ImprimirValoresConferenciaConta decimal(18,4) = NULL,
 @ImprimirSomenteNomeESaldoParaRecebimentoAssinada varchar(255) = NULL
 AS
-UPDATE [Configurações Conta] SET [Imprimir Comprovante Pagamento] = @Imprimir_Comprovante_Pagamento, [Permitir Receber Sem Imprimir Produtos] = @Permitir_Receber_Sem_Imprimir_Produtos, [Permitir Receber Sem Imprimir Conferência] = @Permitir_Receber_Sem_Imprimir_Conferência, [Imprimir Frase Serviço Não Obrigatório] = @Imprimir_Frase_Serviço_Não_Obrigatório, [Imprimir Produtos Preço Zero] = @Imprimir_Produtos_Preço_Zero, [Exibir Frações na Conta] = @Exibir_Frações_na_Conta, [Fechar Conta  Operador] = @Fechar_Conta_Operador, [Exibir Todos Atendentes na Conta] = @Exibir_Todos_Atendentes_na_Conta, [Senha para Fechar F6] = @Senha_para_Fechar_F6, [Exibir Tempo Permanência] = @Exibir_Tempo_Permanência, [Exibir Mensagem Troco] = @Exibir_Mensagem_Troco, [Imprimir Via Cliente Conta Assinada] = @Imprimir_Via_Cliente_Conta_Assinada, [Pedir Dados Cheque] = @Pedir_Dados_Cheque, [Contra Vale Obrigatório] = @Contra_Vale_Obrigatório, [Valor Mínimo Contra Vale] = @Valor_Mínimo_Contra_Vale, [Máximo Valor Repique] = @Máximo_Valor_Repique, [Não Permitir Fechamento F4] = @Não_Permitir_Fechamento_F4, [Não Permitir Fechamento F5] = @Não_Permitir_Fechamento_F5, [Pedir Senha Reabertura de Conta] = @Pedir_Senha_Reabertura_de_Conta, [Exibir Primeiro Pedido] = @Exibir_Primeiro_Pedido, [Imprime Produto 2 Linhas] = @Imprime_Produto_2_Linhas, [Imprime Cupom Como Senha Expandido] = @Imprime_Cupom_Como_Senha_Expandido, [Imprime Observacao do Produto] = @Imprime_Observacao_do_Produto, [Texto Identifica Consumidor] = @Texto_Identifica_Consumidor, [Alertar Repique Dinheiro] = @Alertar_Repique_Dinheiro, [PerguntarDesejaImprimirProdutosPontoProducao] = @PerguntarDesejaImprimirProdutosPontoProducao, [ImprimirValoresConferenciaConta] = @ImprimirValoresConferenciaConta, [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] = @ImprimirSomenteNomeESaldoParaRecebimentoAssinada WHERE [Número Pessoas Padrão Conta] = @Número_Pessoas_Padrão_Conta
+UPDATE [Configurações Conta] SET [Imprimir Comprovante Pagamento] = @Imprimir_Comprovante_Pagamento, [Permitir Receber Sem Imprimir Produtos] = @Permitir_Receber_Sem_Imprimir_Produtos, [Permitir Receber Sem Imprimir Conferência] = @Permitir_Receber_Sem_Imprimir_Conferência, [Imprimir Frase Serviço Não Obrigatório] = @Imprimir_Frase_Serviço_Não_Obrigatório, [Imprimir Produtos Preço Zero] = @Imprimir_Produtos_Preço_Zero, [Exibir Frações na Conta] = @Exibir_Frações_na_Conta, [Fechar Conta  Operador] = @Fechar_Conta_Operador, [Exibir Todos Atendentes na Conta] = @Exibir_Todos_Atendentes_na_Conta, [Senha para Fechar F6] = @Senha_para_Fechar_F6, [Exibir Tempo Permanência] = @Exibir_Tempo_Permanência, [Exibir Mensagem Troco] = @Exibir_Mensagem_Troco, [Imprimir Via Cliente Conta Assinada] = @Imprimir_Via_Cliente_Conta_Assinada, [Pedir Dados Cheque] = @Pedir_Dados_Cheque, [Contra Vale Obrigatório] = @Contra_Vale_Obrigatório, [Valor Mínimo Contra Vale] = CAST(NULLIF(REPLACE(@Valor_Mínimo_Contra_Vale, ',', '.'), '') AS decimal(18,4)), [Máximo Valor Repique] = CAST(NULLIF(REPLACE(@Máximo_Valor_Repique, ',', '.'), '') AS decimal(18,4)), [Não Permitir Fechamento F4] = @Não_Permitir_Fechamento_F4, [Não Permitir Fechamento F5] = @Não_Permitir_Fechamento_F5, [Pedir Senha Reabertura de Conta] = @Pedir_Senha_Reabertura_de_Conta, [Exibir Primeiro Pedido] = @Exibir_Primeiro_Pedido, [Imprime Produto 2 Linhas] = @Imprime_Produto_2_Linhas, [Imprime Cupom Como Senha Expandido] = @Imprime_Cupom_Como_Senha_Expandido, [Imprime Observacao do Produto] = @Imprime_Observacao_do_Produto, [Texto Identifica Consumidor] = @Texto_Identifica_Consumidor, [Alertar Repique Dinheiro] = @Alertar_Repique_Dinheiro, [PerguntarDesejaImprimirProdutosPontoProducao] = @PerguntarDesejaImprimirProdutosPontoProducao, [ImprimirValoresConferenciaConta] = @ImprimirValoresConferenciaConta, [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] = @ImprimirSomenteNomeESaldoParaRecebimentoAssinada WHERE [Número Pessoas Padrão Conta] = @Número_Pessoas_Padrão_Conta
 GO
 CREATE PROCEDURE [Configuracao_Controles_Update]
 @Não_Usar_Tela_Mesas bit = NULL,
@@ -7552,11 +7552,11 @@ CREATE PROCEDURE [Configuracao_Controles_Update]
 @senha_teclado_virtual int = NULL,
 @contabilizar_ticket_medio_produto decimal(18,4) = NULL,
 @ticket_medio_na_tela decimal(18,4) = NULL,
-@HoraInicioInventarioSPED datetime = NULL,
+@HoraInicioInventarioSPED varchar(255) = NULL,
 @GeraBlocoHMensal varchar(255) = NULL,
 @GeraBlocoHFev varchar(255) = NULL,
 @Solicitar_Sangria bit = NULL,
-@Valor_Sangria decimal(18,4) = NULL,
+@Valor_Sangria varchar(255) = NULL,
 @Controle_NFe_Reclassificacao_Caixa varchar(255) = NULL,
 @RegiaoObrigatoria varchar(255) = NULL,
 @Bloqueio_Vendas varchar(255) = NULL,
@@ -7578,7 +7578,7 @@ CREATE PROCEDURE [Configuracao_Controles_Update]
 @EntradaMercadoriaBaixarXMLNFe varchar(255) = NULL,
 @EntradaMercadoriaValidarNFeOnline varchar(255) = NULL
 AS
-UPDATE [Configurações Controles] SET [Não Usar Tela Mesas] = @Não_Usar_Tela_Mesas, [Não Usar Tela Cartão] = @Não_Usar_Tela_Cartão, [Não Usar Tela Balcão] = @Não_Usar_Tela_Balcão, [Não Usar Tela Delivery] = @Não_Usar_Tela_Delivery, [Exibir Mensagem Pendura Bloqueada Delivery] = @Exibir_Mensagem_Pendura_Bloqueada_Delivery, [Usar Busca de Cliente por Loja] = @Usar_Busca_de_Cliente_por_Loja, [Copia Dados Local] = @Copia_Dados_Local, [Fornecedor Obrigatório no Cadastro de Produtos] = @Fornecedor_Obrigatório_no_Cadastro_de_Produtos, [Permitir Alterar Preço Compra Produto Composto] = @Permitir_Alterar_Preço_Compra_Produto_Composto, [senha_teclado_virtual] = @senha_teclado_virtual, [contabilizar_ticket_medio_produto] = @contabilizar_ticket_medio_produto, [ticket_medio_na_tela] = @ticket_medio_na_tela, [GeraBlocoHMensal] = @GeraBlocoHMensal, [GeraBlocoHFev] = @GeraBlocoHFev, [Solicitar_Sangria] = @Solicitar_Sangria, [Valor_Sangria] = @Valor_Sangria, [LancarDespedicioCancelamentoItem] = @LancarDespedicioCancelamentoItem, [BaixarDespedicioFechamentoCaixa] = @BaixarDespedicioFechamentoCaixa, [Teclado_Virtual_Para_Buscar_Cliente_Assinada] = @Teclado_Virtual_Para_Buscar_Cliente_Assinada, [Adicionar_Cliente_Assinada_com_Tecla_Enter] = @Adicionar_Cliente_Assinada_com_Tecla_Enter, [Receber_Com_Enter_telas_Touch] = @Receber_Com_Enter_telas_Touch, [ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal] = @ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal WHERE [Controle de Fidelidade] = @Controle_de_Fidelidade
+UPDATE [Configurações Controles] SET [Não Usar Tela Mesas] = @Não_Usar_Tela_Mesas, [Não Usar Tela Cartão] = @Não_Usar_Tela_Cartão, [Não Usar Tela Balcão] = @Não_Usar_Tela_Balcão, [Não Usar Tela Delivery] = @Não_Usar_Tela_Delivery, [Exibir Mensagem Pendura Bloqueada Delivery] = @Exibir_Mensagem_Pendura_Bloqueada_Delivery, [Usar Busca de Cliente por Loja] = @Usar_Busca_de_Cliente_por_Loja, [Copia Dados Local] = @Copia_Dados_Local, [Fornecedor Obrigatório no Cadastro de Produtos] = @Fornecedor_Obrigatório_no_Cadastro_de_Produtos, [Permitir Alterar Preço Compra Produto Composto] = @Permitir_Alterar_Preço_Compra_Produto_Composto, [senha_teclado_virtual] = @senha_teclado_virtual, [contabilizar_ticket_medio_produto] = @contabilizar_ticket_medio_produto, [ticket_medio_na_tela] = @ticket_medio_na_tela, [GeraBlocoHMensal] = @GeraBlocoHMensal, [GeraBlocoHFev] = @GeraBlocoHFev, [Solicitar_Sangria] = @Solicitar_Sangria, [Valor_Sangria] = CAST(NULLIF(REPLACE(@Valor_Sangria, ',', '.'), '') AS decimal(18,4)), [LancarDespedicioCancelamentoItem] = @LancarDespedicioCancelamentoItem, [BaixarDespedicioFechamentoCaixa] = @BaixarDespedicioFechamentoCaixa, [Teclado_Virtual_Para_Buscar_Cliente_Assinada] = @Teclado_Virtual_Para_Buscar_Cliente_Assinada, [Adicionar_Cliente_Assinada_com_Tecla_Enter] = @Adicionar_Cliente_Assinada_com_Tecla_Enter, [Receber_Com_Enter_telas_Touch] = @Receber_Com_Enter_telas_Touch, [ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal] = @ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal WHERE [Controle de Fidelidade] = @Controle_de_Fidelidade
 GO
 CREATE PROCEDURE [Configuracao_Entregas_Update]
 @Entrega_Taxa decimal(18,4) = NULL,
@@ -7622,7 +7622,7 @@ AS
 UPDATE [Configurações Entrega] SET [Tempo Entrega Padrão] = @Tempo_Entrega_Padrão, [Tempo Adicional para Pedidos] = @Tempo_Adicional_para_Pedidos WHERE [Numero de Pedidos Entregue no Tempo Padrão] = @Numero_de_Pedidos_Entregue_no_Tempo_Padrão
 GO
 CREATE PROCEDURE [Configuracao_Geral_Update]
-@Nº_Loja int = NULL,
+@Nº_Loja varchar(255) = NULL,
 @Bairro varchar(255) = NULL,
 @DDD varchar(255) = NULL,
 @País varchar(255) = NULL,
@@ -7759,7 +7759,7 @@ CREATE PROCEDURE [Configuracao_Multilojas_Update]
 @EmailNotificacaoRemetente varchar(255) = NULL,
 @EmailNotificacaoSenha varchar(255) = NULL,
 @EmailNotificacaoServidor varchar(255) = NULL,
-@EmailNotificacaoPorta int = NULL,
+@EmailNotificacaoPorta varchar(255) = NULL,
 @EmailNotificacaoSSL varchar(255) = NULL,
 @MultiLojas_ReplicarCadastro varchar(255) = NULL
 AS
@@ -7782,7 +7782,7 @@ CREATE PROCEDURE [Configuracao_Perifericos_Update]
 @Dividir_Vários_Cupons_Para_Cartão_Crédito varchar(255) = NULL,
 @Serial_PinPad_Pendura varchar(255) = NULL,
 @Bematech_Restaurante varchar(255) = NULL,
-@Balança_Porta_Serial int = NULL,
+@Balança_Porta_Serial varchar(255) = NULL,
 @Balança_Bits_por_Segundo varchar(255) = NULL,
 @Balança_Paridade varchar(255) = NULL,
 @Balança_Bits_de_Dados varchar(255) = NULL,
@@ -7795,7 +7795,7 @@ CREATE PROCEDURE [Configuracao_Perifericos_Update]
 @Perifericos_TEF_Direcao varchar(255) = NULL,
 @Perifericos_Balanca_Protocolo varchar(255) = NULL,
 @IPServidorTEF varchar(255) = NULL,
-@CodigoEmpresaTEF int = NULL,
+@CodigoEmpresaTEF varchar(255) = NULL,
 @CaminhoArquivoIntegracaoCatraca text = NULL,
 @MascaraIntegracaoCatraca varchar(255) = NULL,
 @RecebimentoComanda varchar(255) = NULL,
@@ -7813,7 +7813,7 @@ INSERT INTO [Configurações Usuarios] ([Codigo], [Operador], [Caixa]) VALUES (@
 GO
 CREATE PROCEDURE [Configuracao_Vendas_Update]
 @Cobrar_Serviço bit = NULL,
-@Valor_Serviço decimal(18,4) = NULL,
+@Valor_Serviço varchar(255) = NULL,
 @Pedir_Atendente varchar(255) = NULL,
 @Vendas_Codigo_Barras varchar(255) = NULL,
 @Cobrar_Frações_Pelo_Preço_Maior decimal(18,4) = NULL,
@@ -7854,7 +7854,7 @@ CREATE PROCEDURE [Configuracao_Vendas_Update]
 @GravarServicoComoProduto varchar(255) = NULL,
 @ImpressaoPendente varchar(255) = NULL
 AS
-UPDATE [Configurações Vendas] SET [Cobrar Serviço] = @Cobrar_Serviço, [Valor Serviço] = @Valor_Serviço, [Pedir Atendente] = @Pedir_Atendente, [Cobrar Frações Pelo Preço Maior] = @Cobrar_Frações_Pelo_Preço_Maior, [Enter Para Cardápio] = @Enter_Para_Cardápio, [Não Imprimir Produtos F3] = @Não_Imprimir_Produtos_F3, [Ocultar Detalhes Mapa] = @Ocultar_Detalhes_Mapa, [Bloquear Enter Para Mapa] = @Bloquear_Enter_Para_Mapa, [Baixar Estoque On Line] = @Baixar_Estoque_On_Line, [Busca Padrão Pendura] = @Busca_Padrão_Pendura, [Senha Para Cortesia] = @Senha_Para_Cortesia, [Texto Serviço] = @Texto_Serviço, [Checar Importação Tabela Produtos] = @Checar_Importação_Tabela_Produtos, [Checar Importação Clientes] = @Checar_Importação_Clientes, [Usar Observações por Subgrupo] = @Usar_Observações_por_Subgrupo, [Imprimir Comprovante de Transferência de Item] = @Imprimir_Comprovante_de_Transferência_de_Item, [Pedir Senha para Transferência de Item] = @Pedir_Senha_para_Transferência_de_Item, [Tecla de Atalho sem Quantidade] = @Tecla_de_Atalho_sem_Quantidade, [Não Carrega Ultimo Atendente] = @Não_Carrega_Ultimo_Atendente, [Pede Senha do Atendente] = @Pede_Senha_do_Atendente, [Trazer Itens Como Transferidos] = @Trazer_Itens_Como_Transferidos, [Imprimir Comprovante Cancelamento F9] = @Imprimir_Comprovante_Cancelamento_F9, [Aplicar Desconto Padrão Somente Subtotal] = @Aplicar_Desconto_Padrão_Somente_Subtotal, [Optar Por Repique] = @Optar_Por_Repique, [RS_Obriga_ID_Consumidor] = @RS_Obriga_ID_Consumidor, [PedirSomenteCPF] = @PedirSomenteCPF, [GravarServicoComoProduto] = @GravarServicoComoProduto, [ImpressaoPendente] = @ImpressaoPendente WHERE [Controle de Tablita] = @Controle_de_Tablita
+UPDATE [Configurações Vendas] SET [Cobrar Serviço] = @Cobrar_Serviço, [Valor Serviço] = CAST(NULLIF(REPLACE(@Valor_Serviço, ',', '.'), '') AS decimal(18,4)), [Pedir Atendente] = @Pedir_Atendente, [Cobrar Frações Pelo Preço Maior] = @Cobrar_Frações_Pelo_Preço_Maior, [Enter Para Cardápio] = @Enter_Para_Cardápio, [Não Imprimir Produtos F3] = @Não_Imprimir_Produtos_F3, [Ocultar Detalhes Mapa] = @Ocultar_Detalhes_Mapa, [Bloquear Enter Para Mapa] = @Bloquear_Enter_Para_Mapa, [Baixar Estoque On Line] = @Baixar_Estoque_On_Line, [Busca Padrão Pendura] = @Busca_Padrão_Pendura, [Senha Para Cortesia] = @Senha_Para_Cortesia, [Texto Serviço] = @Texto_Serviço, [Checar Importação Tabela Produtos] = @Checar_Importação_Tabela_Produtos, [Checar Importação Clientes] = @Checar_Importação_Clientes, [Usar Observações por Subgrupo] = @Usar_Observações_por_Subgrupo, [Imprimir Comprovante de Transferência de Item] = @Imprimir_Comprovante_de_Transferência_de_Item, [Pedir Senha para Transferência de Item] = @Pedir_Senha_para_Transferência_de_Item, [Tecla de Atalho sem Quantidade] = @Tecla_de_Atalho_sem_Quantidade, [Não Carrega Ultimo Atendente] = @Não_Carrega_Ultimo_Atendente, [Pede Senha do Atendente] = @Pede_Senha_do_Atendente, [Trazer Itens Como Transferidos] = @Trazer_Itens_Como_Transferidos, [Imprimir Comprovante Cancelamento F9] = @Imprimir_Comprovante_Cancelamento_F9, [Aplicar Desconto Padrão Somente Subtotal] = @Aplicar_Desconto_Padrão_Somente_Subtotal, [Optar Por Repique] = @Optar_Por_Repique, [RS_Obriga_ID_Consumidor] = @RS_Obriga_ID_Consumidor, [PedirSomenteCPF] = @PedirSomenteCPF, [GravarServicoComoProduto] = @GravarServicoComoProduto, [ImpressaoPendente] = @ImpressaoPendente WHERE [Controle de Tablita] = @Controle_de_Tablita
 GO
 CREATE PROCEDURE [Configuracoes_Balcao_Seleciona]
 AS
@@ -7908,12 +7908,12 @@ CREATE PROCEDURE [Configuracoes_FidelidadeWeb_Update]
 @AbrirTelaFidelidadeWebAutomaticamente bit = NULL,
 @Fidelidade_Servidor varchar(255) = NULL,
 @Fidelidade_DiasParaExpirarOsPontos varchar(255) = NULL,
-@DiasParaConsultarPontos decimal(18,4) = NULL,
+@DiasParaConsultarPontos varchar(255) = NULL,
 @PontoDobroSemanaAniversario bit = NULL,
 @Fidelidade_FatorDeConversao varchar(255) = NULL,
 @Fidelidade_TempoChecagemEnvioPontoPendencia decimal(18,4) = NULL
 AS
-UPDATE [ConfiguracoesFidelidadeWEB] SET [FidelidadeWeb] = @FidelidadeWeb, [ImprimirSaldo] = @ImprimirSaldo, [AbrirTelaFidelidadeWebAutomaticamente] = @AbrirTelaFidelidadeWebAutomaticamente, [DiasParaConsultarPontos] = @DiasParaConsultarPontos, [PontoDobroSemanaAniversario] = @PontoDobroSemanaAniversario
+UPDATE [ConfiguracoesFidelidadeWEB] SET [FidelidadeWeb] = @FidelidadeWeb, [ImprimirSaldo] = @ImprimirSaldo, [AbrirTelaFidelidadeWebAutomaticamente] = @AbrirTelaFidelidadeWebAutomaticamente, [DiasParaConsultarPontos] = CAST(NULLIF(REPLACE(@DiasParaConsultarPontos, ',', '.'), '') AS decimal(18,4)), [PontoDobroSemanaAniversario] = @PontoDobroSemanaAniversario
 GO
 CREATE PROCEDURE [Configuracoes_Financeiro_Seleciona]
 AS

@@ -422,6 +422,86 @@ Partial Public Class FRM_Configuracoes_Geral
                 CampoCarrega(txtNFCe_Numero_Nota_Atual, dr, "NumeroNotaAtual_NFCe")
             End If
 
+            ' O número e a série atuais da NFC-e, que atualiza() compara com os digitados
+            Num_NFe_Atual_NFCe = CStr(Val(txtNFCe_Numero_Nota_Atual.Text))
+            Num_Serie_Atual_NFCe = txtNFCe_Numero_Serie.Text
+
+            dr = LinhaConfiguracao("Configurações MelneLix")
+            If dr IsNot Nothing Then
+                CampoCarrega(txtUsuarioConecta, dr, "Usuario")
+                CampoCarrega(txtSenhaConecta, dr, "Senha")
+                CampoCarrega(txtUsuarioConectaProxy, dr, "UsuarioProxy")
+                CampoCarrega(txtSenhaConectaProxy, dr, "SenhaProxy")
+                CampoCarrega(txtDominioConectaProxy, dr, "DominioProxy")
+            End If
+
+            dr = LinhaConfiguracao("ConfiguracoesSocioTorcedor")
+            If dr IsNot Nothing Then
+                CampoCarrega(chkHabilitarSocioTorcedor, dr, "Habilitado")
+                CampoCarrega(chkGravarLogUploadSocioTorcedor, dr, "GravarLog")
+                CampoCarrega(txtCaminhoIntegracaoSocioTorcedor, dr, "CaminhoIntegracao")
+                CampoCarrega(txtNomeArquivoAssociadoSocioTorcedor, dr, "NomeArquivoAssociado")
+                CampoCarrega(txtNomeArquivoProdutoSocioTorcedor, dr, "NomeArquivoProduto")
+                CampoCarrega(txtServidorFTPSocioTorcedor, dr, "ServidorFTP")
+                CampoCarrega(txtPortaFTPSocioTorcedor, dr, "Porta")
+                CampoCarrega(txtUsuarioFTPSocioTorcedor, dr, "Usuario")
+                If Not IsDBNull(dr("Senha")) Then txtSenhaFTPSocioTorcedor.Text = seg.CriptografaMisterChef(dr("Senha").ToString)
+                CampoCarrega(txtCaminhoSaidaIntegracaoSocioTorcedor, dr, "CaminhoSaidaIntegracao")
+            End If
+
+            dr = LinhaConfiguracao("ConfiguracoesCombo")
+            If dr IsNot Nothing AndAlso Not IsDBNull(dr("Prioridade")) AndAlso CInt(dr("Prioridade")) < cboPrioridade_Combo.Items.Count Then
+                cboPrioridade_Combo.SelectedIndex = CInt(dr("Prioridade"))
+            End If
+
+            dr = LinhaConfiguracao("ConfiguracaoDadosFiscaisCNFM")
+            If dr IsNot Nothing Then
+                CampoCarrega(txtAliquotaCnfm, dr, "Aliquota")
+                CampoCarrega(cboTributoCnfm, dr, "Tributo")
+                CampoCarrega(txtCfopCnfm, dr, "CFOP")
+                CampoCarrega(txtCstCnfm, dr, "CST")
+                CampoCarrega(chkCsosn, dr, "CSOSN")
+            End If
+
+            ' FTP, e-mail, o texto do e-mail de aniversário e o pedido de venda: as classes que os gravam
+            FTPFlex.PesquisaTabelaFTP()
+            txtDominioFTP.Text = FTPFlex.Dominio
+            txtUsuarioFTP.Text = FTPFlex.Usuario
+            txtSenhaFTP.Text = FTPFlex.Senha
+            If FTPFlex.Porta <> 0 Then txtPortaFTP.Text = FTPFlex.Porta
+
+            With New ClassesMisterChefNet.EMail
+                .PesquisaConfiguracao()
+                txtServidorSMTP.Text = .ServidorSMTP
+                txtRemetente.Text = .Remetente
+                txtUsuarioEMail.Text = .Usuario
+                txtSenhaEMail.Text = .Senha
+                If .PortaHasValue AndAlso .Porta <> 0 Then txtPorta.Text = .Porta
+                chkSSL.Checked = .SSL
+                chkEnviarCopiaDeEmailParaCentral.Checked = .EnviarCopiaEmailParaCentral
+                txtEmailDestinatarioTestes.Text = .EmailDestinatarioTestes
+            End With
+
+            With New ClassesMisterChefNet.ConteudoEmail
+                .PesquisaConteudoEmail(ConteudoEmail.TipoEmailEnum.Aniversario)
+                txtAssunto.Text = .Subject
+                txtConteudo.Text = .Body
+            End With
+
+            With New ClassesMisterChefNet.PedidoVenda(ComCLS)
+                .PesquisaConfiguracao()
+                cboPrioridade_Entrega1.SelectedIndex = SelecionaItem(cboPrioridade_Entrega1, .PrioridadeNota1)
+                cboPrioridade_Entrega2.SelectedIndex = SelecionaItem(cboPrioridade_Entrega2, .PrioridadeNota2)
+                cboPrioridade_Entrega3.SelectedIndex = SelecionaItem(cboPrioridade_Entrega3, .PrioridadeNota3)
+                cboPrioridade_Entrega4.SelectedIndex = SelecionaItem(cboPrioridade_Entrega4, .PrioridadeNota4)
+                txtQtdAntecedenciaComodato.Text = .QtdDiasAntecedenciaContratoComodato
+                chkCobrarTaxaEntregaComoFrete.Checked = .CobrarTaxaEntregaComoFrete
+                cboModalidadeFrete.SelectedValue = .ModalidadeFrete
+            End With
+
+            ' Os clientes de TEF cadastrados e o escolhido
+            CarregaConfiguracoesTef()
+
             ' O INI é o deste computador
             If MinhaConfiguracao() Then
                 txtPerifericos_Servidor_GECF.Text = ConfigFile.Ler("Rede GECF", "Servidor", txtPerifericos_Servidor_GECF.Text, ConfigFile.file)
