@@ -17,6 +17,8 @@ Public Module Tela
         Xunit.Assert.True(CType(DoModulo("ComCLS"), ClasseFuncoesGerais).ConfiguracaoMrCHEF(False, False))
         NoModulo("ConfigUsuarioCodigo", "1")
         NoModulo("ConfigUsuarioNome", "ADMINISTRADOR")
+        ' a licence for 10 order-pad terminals
+        NoModulo("Licenca_MT", 10)
     End Sub
 
     ''' <summary>The program's module (Modulo, a Friend module): its fields, read and set.</summary>

@@ -11,7 +11,7 @@ Namespace ClassesMisterChefNet.Configuracoes
     ''' them before the body of Shared Sub New. Because of that, every INI read done in an
     ''' initializer happens before the constructor restores the INI backup.
     ''' </summary>
-    Public Class Config
+    Partial Public Class Config
         Inherits BancoDados.Util.DBUtil
 
         Public Shared Property NomeMaquinaToPay As String
