@@ -163,15 +163,15 @@ CREATE PROCEDURE [Impressoras_Select_Nome]
 AS
 SELECT * FROM [ImpressorasCodigos] WHERE [Modelo Impressora] = @Modelo
 GO
--- the terminal IP register by code (its first search option) or by name (a LIKE pattern)
+-- the terminal IP register by terminal (its first search option) or by IP (a LIKE pattern)
 CREATE PROCEDURE [Terminal_Filtra_Grade]
 @Pesquisa varchar(255) = NULL,
 @Busca_Rapida varchar(255) = NULL
 AS
 IF @Pesquisa LIKE 'C%digo%'
-SELECT * FROM [Terminal IP] WHERE CAST([Codigo] AS varchar(20)) = @Busca_Rapida
+SELECT * FROM [Terminal IP] WHERE CAST([Terminal] AS varchar(20)) = @Busca_Rapida
 ELSE
-SELECT * FROM [Terminal IP] WHERE [Nome] LIKE @Busca_Rapida
+SELECT * FROM [Terminal IP] WHERE [IP] LIKE @Busca_Rapida
 GO
 -- the TEF clients the settings offer, in the order its TEF tab reads them: the traditional TEF
 -- ("Outros", the one chosen), SiTef and Auttar

@@ -5563,6 +5563,8 @@ GO
 CREATE TABLE [Setores de Impressão RF] (
 [Código Setor] int NULL,
 [Setor] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Data Atualização] datetime NULL,
 [Cobrar Serviço] bit NULL DEFAULT 0,
 [Contador Inteiros] int NULL,
 [Código Produto] float NULL,
@@ -12992,18 +12994,21 @@ SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Setores_Carrega_Grade]
 AS
-SELECT * FROM [Setores]
+SELECT [Código Setor], [Setor], [Operador], [Data Atualização] FROM [Setores de Impressão RF] ORDER BY [Código Setor]
 GO
 CREATE PROCEDURE [Setores_Deleta_Registro]
 @Codigo int = NULL
 AS
-DELETE FROM [Setores] WHERE [Codigo] = @Codigo
+DELETE FROM [Setores de Impressão RF] WHERE [Código Setor] = @Codigo
 GO
 CREATE PROCEDURE [Setores_Filtra_Grade]
 @Pesquisa varchar(255) = NULL,
 @Busca_Rapida varchar(255) = NULL
 AS
-SELECT * FROM [Setores]
+IF @Pesquisa LIKE 'C%digo%'
+SELECT [Código Setor], [Setor], [Operador], [Data Atualização] FROM [Setores de Impressão RF] WHERE CAST([Código Setor] AS varchar(20)) = @Busca_Rapida
+ELSE
+SELECT [Código Setor], [Setor], [Operador], [Data Atualização] FROM [Setores de Impressão RF] WHERE [Setor] LIKE @Busca_Rapida
 GO
 CREATE PROCEDURE [Setores_Inserir_Registro]
 @Nome varchar(255) = NULL,
@@ -13011,12 +13016,12 @@ CREATE PROCEDURE [Setores_Inserir_Registro]
 @Operador varchar(255) = NULL,
 @Data_Atualização datetime = NULL
 AS
-INSERT INTO [Setores] ([Nome], [Codigo], [Operador], [Data Atualização]) VALUES (@Nome, @Codigo, @Operador, @Data_Atualização)
+INSERT INTO [Setores de Impressão RF] ([Setor], [Código Setor], [Operador], [Data Atualização]) VALUES (@Nome, @Codigo, @Operador, @Data_Atualização)
 GO
 CREATE PROCEDURE [Setores_Seleciona_Registro]
 @Codigo int = NULL
 AS
-SELECT * FROM [Setores] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT [Código Setor], [Setor], [Operador], [Data Atualização] FROM [Setores de Impressão RF] WHERE (@Codigo IS NULL OR [Código Setor] = @Codigo)
 GO
 CREATE PROCEDURE [Setores_Update_Registro]
 @Codigo int = NULL,
@@ -13024,7 +13029,7 @@ CREATE PROCEDURE [Setores_Update_Registro]
 @Data_Atualização datetime = NULL,
 @Operador varchar(255) = NULL
 AS
-UPDATE [Setores] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Codigo] = @Codigo
+UPDATE [Setores de Impressão RF] SET [Setor] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Código Setor] = @Codigo
 GO
 CREATE PROCEDURE [SetoresdeImpressaoRF_Seleciona]
 @valor varchar(255) = NULL
@@ -13123,7 +13128,7 @@ GO
 CREATE PROCEDURE [Terminal_IP_Deleta_Registro]
 @Codigo int = NULL
 AS
-DELETE FROM [Terminal IP] WHERE [Codigo] = @Codigo
+DELETE FROM [Terminal IP] WHERE [Terminal] = @Codigo
 GO
 CREATE PROCEDURE [Terminal_IP_Inserir_Registro]
 @Nome varchar(255) = NULL,
@@ -13131,12 +13136,12 @@ CREATE PROCEDURE [Terminal_IP_Inserir_Registro]
 @Operador varchar(255) = NULL,
 @Data_Atualização datetime = NULL
 AS
-INSERT INTO [Terminal IP] ([Nome], [Codigo], [Operador], [Data Atualização]) VALUES (@Nome, @Codigo, @Operador, @Data_Atualização)
+INSERT INTO [Terminal IP] ([IP], [Terminal], [Operador], [Data Atualização]) VALUES (@Nome, @Codigo, @Operador, @Data_Atualização)
 GO
 CREATE PROCEDURE [Terminal_IP_Seleciona_Registro]
 @Codigo int = NULL
 AS
-SELECT * FROM [Terminal IP] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [Terminal IP] WHERE (@Codigo IS NULL OR [Terminal] = @Codigo)
 GO
 CREATE PROCEDURE [Terminal_IP_Update_Registro]
 @Codigo int = NULL,
@@ -13144,7 +13149,7 @@ CREATE PROCEDURE [Terminal_IP_Update_Registro]
 @Data_Atualização datetime = NULL,
 @Operador varchar(255) = NULL
 AS
-UPDATE [Terminal IP] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Codigo] = @Codigo
+UPDATE [Terminal IP] SET [IP] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Terminal] = @Codigo
 GO
 CREATE PROCEDURE [Ticket_1a1_ECF_Insert]
 @Nº_Ticket decimal(18,4) = NULL,
