@@ -104,6 +104,7 @@ Partial Public Class FRM_Configuracoes_Geral
                 CampoCarrega(chkCartao_Imprimir_Conferencia_Recebimento_Pre_Pago, dr, "Imprimir Conferência no Recebimento Pré Pago")
                 CampoCarrega(chkCartao_Busca_Telefone_Portaria, dr, "Busca Por Telefone na Portaria")
                 CampoCarrega(chkCartao_Happy_Hour_Habilitado, dr, "Happy Hour Ativado")
+                CampoCarrega(chkCartao_Controle_Menor_Idade, dr, "Controle de Menor Idade")
             End If
 
             dr = LinhaConfiguracao("Configurações Conta")
@@ -121,6 +122,7 @@ Partial Public Class FRM_Configuracoes_Geral
                 CampoCarrega(chkConta_Exibir_Msg_Troco, dr, "Exibir Mensagem Troco")
                 CampoCarrega(chkConta_Imprimir_Via_Cliente_Conta_Assinada, dr, "Imprimir Via Cliente Conta Assinada")
                 CampoCarrega(chkConta_Pedir_Dados_Cheque, dr, "Pedir Dados Cheque")
+                CampoCarrega(txtConta_Numero_Pessoas_Padrao, dr, "Número Pessoas Padrão Conta")
                 CampoCarrega(chkConta_Contra_Vale_Obrigatorio, dr, "Contra Vale Obrigatório")
                 CampoCarrega(txtConta_Valor_Minimo_Contra_Vale, dr, "Valor Mínimo Contra Vale")
                 CampoCarrega(txtConta_Maximo_Repique, dr, "Máximo Valor Repique")
@@ -149,6 +151,7 @@ Partial Public Class FRM_Configuracoes_Geral
                 CampoCarrega(chkControle_Nao_Usar_Cartao, dr, "Não Usar Tela Cartão")
                 CampoCarrega(chkControle_Nao_Usar_Balcao, dr, "Não Usar Tela Balcão")
                 CampoCarrega(chkControle_Nao_Usar_Delivery, dr, "Não Usar Tela Delivery")
+                CampoCarrega(chkControle_Fidelidade, dr, "Controle de Fidelidade")
                 CampoCarrega(chkControle_Exibir_Mensagem_Assinada_Bloqueada, dr, "Exibir Mensagem Pendura Bloqueada Delivery")
                 CampoCarrega(chkControle_Usar_Busca_Cliente_Loja, dr, "Usar Busca de Cliente por Loja")
                 CampoCarrega(chkControle_Copia_Dados_Local, dr, "Copia Dados Local")
@@ -180,10 +183,12 @@ Partial Public Class FRM_Configuracoes_Geral
                 CampoCarrega(chkPerifericos_NaoImprimir_Codigo_Interno_NoCupom, dr, "Não Imprimir Código Interno Cupom")
                 CampoCarrega(cbPerifericos_Modelo_ECF, dr, "Modelo ECF")
                 CampoCarrega(cbPerifericos_Modelo_Gaveta, dr, "Modelo Gaveta")
+                CampoCarrega(chkPerifericos_Controle_Abertura_Gaveta, dr, "Controle Abertura Gaveta")
                 CampoCarrega(cbPerifericos_Serial_Display_Torre, dr, "Serial Display Torre Cliente")
                 CampoCarrega(cbPerifericos_PinPad_Pendura, dr, "Modelo PinPad Pendura")
                 CampoCarrega(cbPerifericos_Etiqueta_Balanca, dr, "Modelo Etiqueta Balança")
                 CampoCarrega(txtPerifericos_Caminho_TEF_Discado, dr, "Caminho TEF Discado")
+                CampoCarrega(txtPerifericos_Vias_TEF, dr, "Número Vias TEF")
                 CampoCarrega(chkPerifericos_TEF_Varios_Cupons_Cartao, dr, "Dividir Vários Cupons Para Cartão Crédito")
                 CampoCarrega(cbPerifericos_Serial_PinPad_Pendura, dr, "Serial PinPad Pendura")
                 CampoCarrega(cbPerifericos_Balanca_Serial, dr, "Balança Porta Serial")
@@ -194,6 +199,7 @@ Partial Public Class FRM_Configuracoes_Geral
                 CampoCarrega(chkPerifericos_Senha_Abertura_Gaveta, dr, "Senha Abertura Gaveta")
                 CampoCarrega(txtPerifericos_Caminho_TEF_Hipercard, dr, "Caminho TEF Hipercard")
                 CampoCarrega(txtIPServidorTEF, dr, "IPServidorTEF")
+                CampoCarrega(txtCodigoEmpresaTEF, dr, "CodigoEmpresaTEF")
                 CampoCarrega(txtCaminhoArquivoIntegracaoCatraca, dr, "CaminhoArquivoIntegracaoCatraca")
                 CampoCarrega(txtMascaraIntegracaoCatraca, dr, "MascaraIntegracaoCatraca")
             End If
@@ -208,6 +214,7 @@ Partial Public Class FRM_Configuracoes_Geral
                 CampoCarrega(chkVendas_Nao_Imprimir_ProdutosF3, dr, "Não Imprimir Produtos F3")
                 CampoCarrega(chkVendas_Ocultar_Detalhes_Mapa, dr, "Ocultar Detalhes Mapa")
                 CampoCarrega(chkVendas_Bloquear_Enter_Mapa, dr, "Bloquear Enter Para Mapa")
+                CampoCarrega(chkVendas_Controle_Tablita, dr, "Controle de Tablita")
                 CampoCarrega(chkVendas_Baixar_Estoque_OnLine, dr, "Baixar Estoque On Line")
                 If dr.Table.Columns.Contains("Busca Padrão Pendura") AndAlso Not IsDBNull(dr("Busca Padrão Pendura")) Then cbVendas_Busca_Padrao_Pedura.SelectedIndex = CInt(dr("Busca Padrão Pendura"))
                 CampoCarrega(chkVendas_Senha_Para_Cortesia, dr, "Senha Para Cortesia")
@@ -272,12 +279,15 @@ Partial Public Class FRM_Configuracoes_Geral
                 CampoCarrega(chkEntrega_Habilitar_Pedido_Espera, dr, "Habilitar Pedido em Espera")
                 CampoCarrega(chkEntrega_Taxa_Entrega_Quantidade, dr, "Taxa de Entrega por Quantidade")
                 CampoCarrega(chkEntrega_Usar_Central_Entrega, dr, "Usar Central de Entregas")
+                CampoCarrega(txt_Entrega_Numero_Loja_Central, dr, "Numero Loja Central")
                 CampoCarrega(chkEntrega_Alerta_Historico_Cliente, dr, "Alerta Historico Cliente")
                 CampoCarrega(chkEntrega_Avisar_Cliente_Inativo, dr, "Avisar Cliente Inativo")
+                CampoCarrega(txt_Entrega_Numero_Dias_Cliente_Inativo, dr, "Nº Dias Cliente Inativo")
                 CampoCarrega(chkEntrega_Avisar_Aniversariante_Mes, dr, "Avisar Aniversariante do Mes")
                 CampoCarrega(chkEntrega_Imprimir_Conferencia_Finalizacao, dr, "Imprimir_Conferencia_Finalizacao")
                 CampoCarrega(chkEntrega_Imprimir_Conferencia_ExpedicaoPedido, dr, "Imprimir_Conferencia_Expedicao_Pedido")
                 CampoCarrega(txtEntrega_Tempo_Entrega_Padrao, dr, "Tempo Entrega Padrão")
+                CampoCarrega(txtEntrega_N_Pedidos_Entregues_Tempo_Padrao, dr, "Numero de Pedidos Entregue no Tempo Padrão")
                 CampoCarrega(txtEntrega_Tempo_Adicional_Pedidos, dr, "Tempo Adicional para Pedidos")
             End If
 
@@ -510,7 +520,8 @@ Partial Public Class FRM_Configuracoes_Geral
                 txtPerifericos_Vias_TEF.Text = ConfigFile.Ler("TEF Padrao", "Vias", txtPerifericos_Vias_TEF.Text, ConfigFile.file)
                 txtRede_Servidor.Text = ConfigFile.Ler("Rede", "Servidor", txtRede_Servidor.Text, ConfigFile.file)
                 txtRede_Servidor_Local.Text = ConfigFile.Ler("Rede Local", "Servidor", txtRede_Servidor_Local.Text, ConfigFile.file)
-                txtLoja.Text = ConfigFile.Ler("Dados do Cliente", "Loja", txtLoja.Text, ConfigFile.file)
+                ' a loja em que o programa roda, quando o INI deste computador não a tem
+                txtLoja.Text = ConfigFile.Ler("Dados do Cliente", "Loja", ClasseFuncoesGerais.ConfigLoja, ConfigFile.file)
                 chkNFe_Habilitado.Checked = (ConfigFile.Ler("NFE", "Habilitado", "0", ConfigFile.file) = "1")
             End If
 

@@ -152,7 +152,8 @@ namespace DevExpress.XtraEditors.Repository
     public class RepositoryItem : Component, ISupportInitialize
     {
         public void BeginInit() { }
-        public void EndInit() { }
+        // the settings made between BeginInit and EndInit reach the editor, as its own EndInit does
+        public void EndInit() => Change();
         internal event Action Changed;
         internal void Change() => Changed?.Invoke();
         public RepositoryItem()

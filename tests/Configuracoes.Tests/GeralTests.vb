@@ -50,6 +50,7 @@ Public Class GeralTests
             Assert.True(gravou, String.Join(" / ", mensagens))
             Assert.Equal(marcado, CBool(Ambiente.Consulta("SELECT [Imprimir Bar Balcão] FROM [Configurações Balcao]").Rows(0)(0)))
             Assert.Equal("servidor-teste", Util.ConfigFile.Ler("Rede", "Servidor", "", Util.ConfigFile.file))
+            Assert.Equal("COM2", Ambiente.Consulta("SELECT [Serial Display Torre Cliente] FROM [Configurações Periféricos]").Rows(0)(0))
         Finally
             f.Dispose()
         End Try
@@ -58,6 +59,7 @@ Public Class GeralTests
         Try
             Assert.Equal(marcado, CType(Tela.Campo(outra, "chkBalcao_Imprimir_Bar"), DevExpress.XtraEditors.CheckEdit).Checked)
             Assert.Equal("servidor-teste", CType(Tela.Campo(outra, "txtRede_Servidor"), Control).Text)
+            Assert.Equal("COM2", CType(Tela.Campo(outra, "cbPerifericos_Serial_Display_Torre"), Control).Text)
         Finally
             outra.Dispose()
         End Try
