@@ -556,10 +556,11 @@ CREATE TABLE [Cartões Crédito] (
 [Tipo Pagamento] bit NULL DEFAULT 0,
 [Data Atualização] datetime NULL,
 [Desconto] decimal(18,4) NULL,
-[Fechar Data Caixa] datetime NULL,
+[Fechar Data Caixa] bit NULL DEFAULT 0,
 [No Dias] int NULL,
 [Operador] varchar(100) NULL,
-[Operadora] varchar(100) NULL
+[Operadora] varchar(100) NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Cartoes Gerados] (
@@ -4467,7 +4468,8 @@ CREATE TABLE [Operacao Central de Entrega] (
 )
 GO
 CREATE TABLE [Operadoras] (
-[ID_OPERADORA] int NULL
+[ID_OPERADORA] int NULL,
+[NOME_OPERADORA] varchar(100) NULL
 )
 GO
 CREATE TABLE [ORCAMENTO] (
@@ -6503,53 +6505,69 @@ AS
 SELECT * FROM [CFOP]
 GO
 CREATE PROCEDURE [Cartoes_Credito_Carrega_Grade]
-AS
-SELECT * FROM [Cartões Crédito]
-GO
-CREATE PROCEDURE [Cartoes_Credito_Delete_Registro]
-@Código_Cartão decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Cartões Crédito] WHERE [Código Cartão] = @Código_Cartão AND [Loja] = @Loja
+SELECT [Código Cartão], [Nome Cartão], [No Dias], [Desconto], [Fechar Data Caixa], [Tipo Cartão], [Operador], [Data Atualização], [Operadora], [OperadoraCartao], [Loja]
+FROM [Cartões Crédito] WHERE [Loja] = @Loja ORDER BY [Nome Cartão]
+GO
+CREATE PROCEDURE [Cartoes_Credito_Delete_Registro]
+@CodigoCartao decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+DELETE FROM [Cartões Crédito] WHERE [Código Cartão] = @CodigoCartao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Credito_Filtra_Grade_Numerico]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cartões Crédito] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Cartão], [Nome Cartão], [No Dias], [Desconto], [Fechar Data Caixa], [Tipo Cartão], [Operador], [Data Atualização], [Operadora], [OperadoraCartao], [Loja]
+FROM [Cartões Crédito]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Código Cartão' AND [Código Cartão] = @BuscaRapida)
+  OR (@Pesquisa = 'No de Dias' AND [No Dias] = @BuscaRapida)
+  OR (@Pesquisa = 'Desconto' AND [Desconto] = @BuscaRapida))
+ORDER BY [Nome Cartão]
 GO
 CREATE PROCEDURE [Cartoes_Credito_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cartões Crédito] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Cartão], [Nome Cartão], [No Dias], [Desconto], [Fechar Data Caixa], [Tipo Cartão], [Operador], [Data Atualização], [Operadora], [OperadoraCartao], [Loja]
+FROM [Cartões Crédito]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Nome Cartão' AND [Nome Cartão] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida))
+ORDER BY [Nome Cartão]
 GO
 CREATE PROCEDURE [Cartoes_Credito_Seleciona_Registro]
-@Codigo float = NULL,
+@CodigoCartao decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cartões Crédito] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Cartões Crédito] WHERE [Código Cartão] = @CodigoCartao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Credito_Seleciona_Registro_GUID]
-@Codigo float = NULL,
+@GUID varchar(50) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cartões Crédito] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Cartões Crédito] WHERE [GUID] = @GUID AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Credito_Update_Registro]
-@nome_cartão varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@NDias decimal(18,4) = NULL,
-@DescontoOperadora decimal(18,4) = NULL,
-@DataBaseada bit = NULL,
-@Código_Cartão decimal(18,4) = NULL,
+@NomeCartao varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NumeroDias int = NULL,
+@Desconto decimal(18,4) = NULL,
+@FecharDataCaixa bit = NULL,
+@CodigoCartao decimal(18,4) = NULL,
 @Loja int = NULL,
-@tipo_cartão varchar(255) = NULL
+@TipoCartao varchar(100) = NULL,
+@Operadora varchar(100) = NULL,
+@OperadoraCartao decimal(18,4) = NULL
 AS
-UPDATE [Cartões Crédito] SET [nome cartão] = @nome_cartão, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [tipo cartão] = @tipo_cartão WHERE [Código Cartão] = @Código_Cartão AND [Loja] = @Loja
+UPDATE [Cartões Crédito] SET [Nome Cartão] = @NomeCartao, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [No Dias] = @NumeroDias, [Desconto] = @Desconto, [Fechar Data Caixa] = @FecharDataCaixa, [Tipo Cartão] = @TipoCartao, [Operadora] = @Operadora, [OperadoraCartao] = @OperadoraCartao
+WHERE [Código Cartão] = @CodigoCartao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Gerados_Seleciona]
 AS
@@ -9214,63 +9232,80 @@ AS
 SELECT [Código Composição], [Quantidade] FROM [Composições] WHERE [Código Composto] = @ProdutoNivel_1 AND [LOJA] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque]
+SELECT T.[Contador], T.[Terminal], T.[Local Produção], E.[Nome Estoque], T.[Operador], T.[Código Estoque], T.[Data Atualização]
+FROM [Estoque Terminais] T LEFT JOIN [Estoque Cadastro] E ON E.[Código Estoque] = T.[Código Estoque] AND E.[Loja] = T.[Loja]
+WHERE T.[Loja] = @Loja ORDER BY T.[Terminal], T.[Local Produção]
 GO
 CREATE PROCEDURE [Estoque_Terminais_Delete]
 @Contador int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Estoque] WHERE [Contador] = @Contador AND [Loja] = @Loja
+DELETE FROM [Estoque Terminais] WHERE [Contador] = @Contador AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Filtra_Grade_Numero]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the only numeric criterion is Terminal)
+SELECT T.[Contador], T.[Terminal], T.[Local Produção], E.[Nome Estoque], T.[Operador], T.[Código Estoque], T.[Data Atualização]
+FROM [Estoque Terminais] T LEFT JOIN [Estoque Cadastro] E ON E.[Código Estoque] = T.[Código Estoque] AND E.[Loja] = T.[Loja]
+WHERE T.[Loja] = @Loja AND T.[Terminal] = @BuscaRapida ORDER BY T.[Terminal], T.[Local Produção]
 GO
 CREATE PROCEDURE [Estoque_Terminais_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT T.[Contador], T.[Terminal], T.[Local Produção], E.[Nome Estoque], T.[Operador], T.[Código Estoque], T.[Data Atualização]
+FROM [Estoque Terminais] T LEFT JOIN [Estoque Cadastro] E ON E.[Código Estoque] = T.[Código Estoque] AND E.[Loja] = T.[Loja]
+WHERE T.[Loja] = @Loja
+AND ((@Pesquisa = 'Ponto de Produção' AND T.[Local Produção] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Nome Estoque' AND E.[Nome Estoque] LIKE @BuscaRapida))
+ORDER BY T.[Terminal], T.[Local Produção]
 GO
 CREATE PROCEDURE [Estoque_Terminais_Inserir]
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
 @Terminal int = NULL,
-@PontoProducao varchar(255) = NULL,
-@Estoque decimal(18,4) = NULL,
+@LocalProducao varchar(100) = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Estoque] ([Data Atualização], [Operador], [Terminal], [Loja]) VALUES (@Data_Atualização, @Operador, @Terminal, @Loja)
+INSERT INTO [Estoque Terminais] ([Data Atualização], [Operador], [Terminal], [Local Produção], [Código Estoque], [Loja])
+VALUES (@DataAtualizacao, @Operador, @Terminal, @LocalProducao, @CodigoEstoque, @Loja)
 GO
 CREATE PROCEDURE [Estoque_Terminais_Seleciona_Registro]
 @Contador int = NULL,
 @Loja int = NULL,
 @Maximo bit = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Contador IS NULL OR [Contador] = @Contador) AND (@Loja IS NULL OR [Loja] = @Loja)
+IF @Maximo = 1
+SELECT @Contador = MAX([Contador]) FROM [Estoque Terminais] WHERE [Loja] = @Loja
+SELECT T.[Contador], T.[Terminal], T.[Local Produção], E.[Nome Estoque], T.[Operador], T.[Código Estoque], T.[Data Atualização]
+FROM [Estoque Terminais] T LEFT JOIN [Estoque Cadastro] E ON E.[Código Estoque] = T.[Código Estoque] AND E.[Loja] = T.[Loja]
+WHERE T.[Contador] = @Contador AND T.[Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Update]
 @Contador int = NULL,
 @Loja int = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
 @Terminal int = NULL,
-@PontoProducao varchar(255) = NULL,
-@Estoque decimal(18,4) = NULL
+@LocalProducao varchar(100) = NULL,
+@CodigoEstoque decimal(18,4) = NULL
 AS
-UPDATE [Estoque] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Terminal] = @Terminal WHERE [Contador] = @Contador AND [Loja] = @Loja
+UPDATE [Estoque Terminais] SET [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Terminal] = @Terminal, [Local Produção] = @LocalProducao, [Código Estoque] = @CodigoEstoque
+WHERE [Contador] = @Contador AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Verifica_Repetido]
 @Terminal int = NULL,
-@PontoProducao varchar(255) = NULL,
+@LocalProducao varchar(100) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Contador] FROM [Estoque Terminais] WHERE [Terminal] = @Terminal AND [Local Produção] = @LocalProducao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Update_Registro_01_30]
 @Nome_Produto varchar(255) = NULL,
