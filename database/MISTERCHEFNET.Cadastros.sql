@@ -9,6 +9,36 @@ CREATE TABLE [Estoque Terminais] (
 CONSTRAINT [PK_Estoque Terminais] PRIMARY KEY ([Contador])
 )
 GO
+-- the states (UF) with their IBGE codes, which the registers' state combos list
+INSERT INTO [IBGE UF] ([Codigo IBGE], [Sigla UF], [NOME UF]) VALUES
+(12, 'AC', 'ACRE'),
+(27, 'AL', 'ALAGOAS'),
+(16, 'AP', 'AMAPÁ'),
+(13, 'AM', 'AMAZONAS'),
+(29, 'BA', 'BAHIA'),
+(23, 'CE', 'CEARÁ'),
+(53, 'DF', 'DISTRITO FEDERAL'),
+(32, 'ES', 'ESPÍRITO SANTO'),
+(52, 'GO', 'GOIÁS'),
+(21, 'MA', 'MARANHÃO'),
+(51, 'MT', 'MATO GROSSO'),
+(50, 'MS', 'MATO GROSSO DO SUL'),
+(31, 'MG', 'MINAS GERAIS'),
+(15, 'PA', 'PARÁ'),
+(25, 'PB', 'PARAÍBA'),
+(41, 'PR', 'PARANÁ'),
+(26, 'PE', 'PERNAMBUCO'),
+(22, 'PI', 'PIAUÍ'),
+(33, 'RJ', 'RIO DE JANEIRO'),
+(24, 'RN', 'RIO GRANDE DO NORTE'),
+(43, 'RS', 'RIO GRANDE DO SUL'),
+(11, 'RO', 'RONDÔNIA'),
+(14, 'RR', 'RORAIMA'),
+(42, 'SC', 'SANTA CATARINA'),
+(35, 'SP', 'SÃO PAULO'),
+(28, 'SE', 'SERGIPE'),
+(17, 'TO', 'TOCANTINS')
+GO
 CREATE PROCEDURE [Cartoes_Credito_Inserir_Registro]
 @GUID varchar(50) = NULL,
 @NomeCartao varchar(100) = NULL,

@@ -3376,7 +3376,7 @@ GO
 CREATE TABLE [IBGE UF] (
 [Codigo IBGE] int NULL,
 [Sigla UF] varchar(2) NULL,
-[NOME UF] varchar(2) NULL
+[NOME UF] varchar(50) NULL
 )
 GO
 CREATE TABLE [HistoricoMovimentacaoEstoque] (
@@ -5744,7 +5744,9 @@ CREATE TABLE [Tickets] (
 [Dia da Semana] int NULL,
 [No Dias] int NULL,
 [Operador] varchar(100) NULL,
-[Taxa Bancária] decimal(18,4) NULL
+[Taxa Bancária] decimal(18,4) NULL,
+[Loja] int NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [TimesFutebol] (
@@ -7085,8 +7087,9 @@ AS
 SELECT * FROM [Coletores]
 GO
 CREATE PROCEDURE [ComboProduto_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+SELECT [codigo] AS [Codigo], [Descricao], [ValorDesconto] FROM [Combo] WHERE [Código Loja] = @Loja ORDER BY [codigo]
 GO
 CREATE PROCEDURE [ComboProduto_Carrega_Grade_ProdutosSubGrupo]
 @CodigoComboEdicao decimal(18,4) = NULL,
@@ -7269,8 +7272,10 @@ AS
 INSERT INTO [Conciliação de Caixa] ([Loja], [Nº Caixa], [Nº Fechamento], [Tipo Pagamento], [Período]) VALUES (@Loja, @Nº_Caixa, @Nº_Fechamento, @Tipo_Pagamento, @Período)
 GO
 CREATE PROCEDURE [Conciliacao_Pendentes_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Conciliação de Caixa]
+SELECT DISTINCT [Data/Hora Abertura], [Nº Fechamento], [Nº Caixa], [Loja]
+FROM [Conciliação de Caixa] WHERE [Loja] = @Loja AND ISNULL([Conciliado], 0) = 0 ORDER BY [Data/Hora Abertura]
 GO
 CREATE PROCEDURE [Conciliacao_Seleciona_Data_Vcto]
 @Tipo_Pagamento varchar(255) = NULL,
@@ -8253,8 +8258,10 @@ AS
 SELECT * FROM [Contas Financeiras]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Contas Financeiras]
+SELECT [Código Conta], [Nome Conta], [Agencia], [DigitoVerificadorAgencia], [Nome Agencia], [Conta Corrente], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Limite], [Código Conta] AS [IdContaFinanceira]
+FROM [Contas Financeiras] WHERE [Loja] = @Loja ORDER BY [Código Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Delete_Registro]
 @Código_Conta int = NULL,
@@ -8339,8 +8346,10 @@ AS
 SELECT * FROM [Contas a Pagar]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar]
+SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histórico1], [Plano de Contas], [Plano de Contas2], [N Documento], [Data Emissão], [Valor Pagamento], [Data Pagamento]
+FROM [Contas a Pagar] WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_1]
 @TextoNulo varchar(255) = NULL
@@ -9017,8 +9026,9 @@ AS
 SELECT * FROM [Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque Auxiliar]
+SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro] WHERE [Loja] = @Loja ORDER BY [Código Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Deleta_Produto]
 @Código_Produto float = NULL,
@@ -9964,33 +9974,51 @@ AS
 SELECT * FROM [Funcionários] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Funcionarios_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários]
+SELECT [Código Funcionário], [Nome Funcionário], [Habilitado], [Comissão], [DDD], [Telefone]
+FROM [Funcionários] WHERE [Loja] = @Loja ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Delete_Registro]
-@Código_Funcionário int = NULL
+@CodigoFuncionario int = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Funcionários] WHERE [Código Funcionário] = @Código_Funcionário
+DELETE FROM [Funcionários] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Funcionarios_Filtra_Grade_Codigo]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Funcionário], [Nome Funcionário], [Habilitado], [Comissão], [DDD], [Telefone]
+FROM [Funcionários]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Código Funcionário' AND [Código Funcionário] = @BuscaRapida)
+  OR (@Pesquisa = 'Comissão' AND [Comissão] = @BuscaRapida))
+ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Filtra_Grade_Numerico]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Funcionário], [Nome Funcionário], [Habilitado], [Comissão], [DDD], [Telefone]
+FROM [Funcionários]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'DDD' AND [DDD] = @BuscaRapida)
+  OR (@Pesquisa = 'Telefone' AND [Telefone] = @BuscaRapida))
+ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários]
+-- unused: @Pesquisa (the only text criterion is Nome Funcionário)
+SELECT [Código Funcionário], [Nome Funcionário], [Habilitado], [Comissão], [DDD], [Telefone]
+FROM [Funcionários]
+WHERE [Loja] = @Loja AND [Nome Funcionário] LIKE @BuscaRapida
+ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Inserir_Registro_01_26]
 @STR varchar(255) = NULL,
@@ -10030,9 +10058,10 @@ AS
 INSERT INTO [Funcionários] ([Agente]) VALUES (@Agente)
 GO
 CREATE PROCEDURE [Funcionarios_Seleciona_Registro]
-@Codigo float = NULL
+@CodigoFuncionario int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [Funcionários] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Funcionarios_Update_Registro_01_26]
 @Nome_Funcionário varchar(255) = NULL,
@@ -10072,15 +10101,16 @@ AS
 UPDATE [Funcionários] SET [Nome Funcionário] = @Nome_Funcionário, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [Telefone] = @Telefone, [Carteira Profissional] = @Carteira_Profissional, [CPF] = @CPF, [Setor] = @Setor, [Cargo] = @Cargo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Data Admissão] = @Data_Admissão, [Data Demissão] = @Data_Demissão, [Habilitado] = @Habilitado, [Observação] = @Observação, [Comissão] = @Comissão, [Tablita] = @Tablita, [Mão Touch Screen] = @Mão_Touch_Screen, [DDD] = @DDD, [Perfil] = @Perfil, [Repique] = @Repique, [Complemento] = @Complemento, [Agente] = @Agente WHERE [Código Funcionário] = @Código_Funcionário AND [Loja] = @Loja AND [Numero] = @Numero
 GO
 CREATE PROCEDURE [Funcionarios_Verifica_Codigo_Existente]
-@Código_Funcionário int = NULL,
+@CodigoFuncionario int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Funcionário] FROM [Funcionários] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Funcionarios_Verifica_Senha]
-@Código_Funcionário int = NULL
+@CodigoFuncionario int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário)
+SELECT [Código Funcionário], [Nome Funcionário], [Senha] FROM [Funcionários] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [FuncionariosAcessoDelete]
 @Código_Funcionário int = NULL,
@@ -10236,8 +10266,10 @@ AS
 INSERT INTO [Giro de Mesas] ([Código Loja], [Data Caixa], [Mesa], [Faturamento]) VALUES (@Código_Loja, @Data_Caixa, @Mesa, @Faturamento)
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Grupo Subgrupo]
+SELECT [Código], [Grupo], [Descrição], [Operador], [Exibir na Venda], [Pedido Completo], [Ordem]
+FROM [Grupo Subgrupo] WHERE [Loja] = @Loja ORDER BY [Grupo], [Ordem], [Descrição]
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Delete_Registro]
 @Código int = NULL
@@ -10351,8 +10383,10 @@ AS
 UPDATE [Imprime Monitor] SET [Observação] = @Observação, [deleta] = @deleta WHERE [codigo] = @codigo AND [Código Produto] = @Código_Produto AND [contador] = @contador
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [IntegracaoPedidosOnline]
+SELECT [CodigoIntegracao], [NomeIntegracao], [Comissao], [TipoComissao], [GerarContasAPagar], [DiaMesFechamentoFatura], [DiaMesVencimento]
+FROM [IntegracaoPedidosOnline] WHERE [Loja] = @Loja ORDER BY [CodigoIntegracao]
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Delete_Registro]
 @Codigo decimal(18,4) = NULL,
@@ -10910,8 +10944,10 @@ AS
 INSERT INTO [Mapa Resumo] ([Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB]) VALUES (@Nº_Serie_ECF, @MF_Adicional, @Tipo_ECF, @Marca_ECF, @Modelo_ECF, @Versao_do_SB)
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select]
+@Loja int = NULL
 AS
-SELECT * FROM [Mapa Resumo]
+SELECT [Data Movimento], [Nº Serie ECF], [Nº ECF], [Marca ECF], [Modelo ECF], [Tipo ECF], [COO], [CRO], [CRZ], [Data/Hora Emissao Z], [Nº Caixa], [ID]
+FROM [Mapa Resumo] WHERE [Código Loja] = @Loja ORDER BY [Data Movimento] DESC, [ID] DESC
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select_Um]
 @Codigo varchar(255) = NULL,
@@ -12461,8 +12497,10 @@ AS
 SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Produtos_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Produto]
+SELECT [Código Produto], [Nome Produto], [Grupo], [Subgrupo], [Quantidade Estoque], [Preço Venda]
+FROM [Estoque] WHERE [Loja] = @Loja ORDER BY [Código Produto]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Grupos]
 @Loja int = NULL
@@ -12475,11 +12513,15 @@ AS
 SELECT * FROM [Produto]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Lojas]
-@Licenca_Multilojas_QTDE varchar(255) = NULL,
-@Loja int = NULL,
-@Operador varchar(255) = NULL
+@QuantidadeLojasLicenca int = NULL,
+@Multilojas bit = NULL,
+@CodigoOperador int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT L.[Código Loja], L.[NOME LOJA] AS [Nome Loja], L.[Cidade], L.[Estado], L.[DDD], L.[Telefone]
+FROM [Lojas] L
+WHERE (@Multilojas = 1 AND (SELECT COUNT(*) FROM [Lojas] A WHERE A.[Código Loja] < L.[Código Loja]) < @QuantidadeLojasLicenca)
+OR (ISNULL(@Multilojas, 0) = 0 AND L.[Código Loja] IN (SELECT F.[Loja] FROM [Funcionários] F WHERE F.[Código Funcionário] = @CodigoOperador))
+ORDER BY L.[Código Loja]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NaturezaOperacaoISSQN]
 @p1 decimal(18,4) = NULL
@@ -13201,8 +13243,10 @@ AS
 SELECT * FROM [Ticket 1a1 ECF] WHERE (@Nº_Ticket IS NULL OR [Nº Ticket] = @Nº_Ticket)
 GO
 CREATE PROCEDURE [Tickets_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets]
+SELECT [Código Ticket], [Nome Ticket], [No Dias], [Desconto], [Dia da Semana], [Taxa Bancária]
+FROM [Tickets] WHERE [Loja] = @Loja ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Tickets_Delete_Registro]
 @Código_Ticket decimal(18,4) = NULL,
