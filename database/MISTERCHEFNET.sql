@@ -3197,7 +3197,9 @@ CREATE TABLE [FTP] (
 [Data Inicio] datetime NULL,
 [Data Termino] datetime NULL,
 [Erro Ftp] varchar(255) NULL,
-[Porta] int NULL
+[Porta] int NULL,
+[Arquivo] varchar(255) NULL,
+[Status] int NULL
 )
 GO
 CREATE TABLE [Funcionários] (
@@ -9950,22 +9952,22 @@ AS
 UPDATE [Fornecedores] SET [Nome Fornecedor] = @Nome_Fornecedor, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @País, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [e-mail] = @e_mail, [Contato] = @Contato, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [www] = @www, [Complemento] = @Complemento WHERE [Código Fornecedor] = @Código_Fornecedor AND [Numero] = @Numero
 GO
 CREATE PROCEDURE [FTP_GravaLog]
-@Tipo_Acao int = NULL,
-@SQL text = NULL,
-@Data_Inicio datetime = NULL,
-@Data_Termino datetime = NULL,
-@SQL2 decimal(18,4) = NULL,
-@Erro_Ftp varchar(255) = NULL
+@TipoAcao int = NULL,
+@Arquivo varchar(255) = NULL,
+@DataInicio datetime = NULL,
+@DataTermino datetime = NULL,
+@Status int = NULL,
+@ErroFtp varchar(255) = NULL
 AS
-SELECT * FROM [FTP]
+INSERT INTO [FTP] ([Tipo Acao], [Arquivo], [Data Inicio], [Data Termino], [Status], [Erro Ftp]) VALUES (@TipoAcao, @Arquivo, @DataInicio, @DataTermino, @Status, @ErroFtp)
 GO
 CREATE PROCEDURE [FTP_Inserir]
-@SQL text = NULL,
-@SQL2 varchar(255) = NULL,
-@SQL3 varchar(255) = NULL,
+@Servidor varchar(255) = NULL,
+@Usuario varchar(100) = NULL,
+@Senha varchar(100) = NULL,
 @Porta int = NULL
 AS
-INSERT INTO [FTP] ([SQL], [Porta]) VALUES (@SQL, @Porta)
+INSERT INTO [FTP Servidor] ([Servidor], [Usuario], [Senha], [Porta]) VALUES (@Servidor, @Usuario, @Senha, @Porta)
 GO
 CREATE PROCEDURE [Funcionario_Seleciona_Nome]
 @Codigo float = NULL,
@@ -11050,8 +11052,9 @@ AS
 UPDATE [Mapa Resumo] SET [Data Movimento] = @Data_Movimento, [Tipo ECF] = @Tipo_ECF, [Marca ECF] = @Marca_ECF, [Modelo ECF] = @Modelo_ECF, [CRZ] = @CRZ, [COO] = @COO, [CRO] = @CRO, [Data/Hora Emissao Z] = @Data_Hora_Emissao_Z, [Venda Bruta] = @Venda_Bruta, [Totalizador Geral] = @Totalizador_Geral, [TP 01] = @TP_01, [TP 02] = @TP_02, [TP 03] = @TP_03, [TP 04] = @TP_04, [TP 05] = @TP_05, [TP 06] = @TP_06, [TP 07] = @TP_07, [TP 08] = @TP_08, [TP 09] = @TP_09, [TP 10] = @TP_10, [TP 11] = @TP_11, [TP 12] = @TP_12, [TP 13] = @TP_13, [TP 14] = @TP_14, [TP 15] = @TP_15, [TP 16] = @TP_16, [Totalizador de Insencao de ICMS] = @Totalizador_de_Insencao_de_ICMS, [Totalizador de Nao Incidencia de ICMS] = @Totalizador_de_Nao_Incidencia_de_ICMS, [Totalizador de Substituicao Tributaria de ICMS] = @Totalizador_de_Substituicao_Tributaria_de_ICMS, [Totalizador de Insencao de ISSQN] = @Totalizador_de_Insencao_de_ISSQN, [Totalizador de Nao Incidencia de ISSQN] = @Totalizador_de_Nao_Incidencia_de_ISSQN, [Totalizador de Substituicao Tributaria de ISSQN] = @Totalizador_de_Substituicao_Tributaria_de_ISSQN, [Totalizador de Acrescimos em ICMS] = @Totalizador_de_Acrescimos_em_ICMS, [Totalizador de Acrescimos em ISSQN] = @Totalizador_de_Acrescimos_em_ISSQN, [Totalizador de Sangria] = @Totalizador_de_Sangria, [Totalizador de Suprimento] = @Totalizador_de_Suprimento, [Venda Líquida] = @Venda_Líquida WHERE [ID] = @ID AND [Nº Serie ECF] = @Nº_Serie_ECF AND [Nº Ordem Usuario] = @Nº_Ordem_Usuario
 GO
 CREATE PROCEDURE [MapaMesaSelecionaUltimoPedido]
+@Mesa int = NULL
 AS
-SELECT * FROM [pedido]
+SELECT MAX([Data/Hora]) AS [Data/Hora] FROM [Movimentação] WHERE [MESA] = @Mesa AND ISNULL([Encerrado], 0) = 0
 GO
 CREATE PROCEDURE [MapaResumo_DeletarDuplicados]
 @Function varchar(255) = NULL

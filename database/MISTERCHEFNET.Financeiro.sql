@@ -1,0 +1,33 @@
+CREATE PROCEDURE [Calendario_Contas_Filtra_Grade]
+@DataInicial datetime = NULL,
+@DataFinal datetime = NULL,
+@Pesquisa varchar(100) = NULL,
+@Loja int = NULL,
+@Pagamento bit = 0,
+@Todos bit = 0
+AS
+-- unused: @Pesquisa (the only criterion is Data Vencimento)
+SELECT [Marcar], [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [N Documento], [Plano de Contas], [Plano de Contas2], [Data Emissão], [Valor Pagamento], [Data Pagamento]
+FROM [Contas a Pagar]
+WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+AND [Data Vencimento] >= @DataInicial AND [Data Vencimento] < DATEADD(day, 1, @DataFinal)
+AND (@Todos = 1 OR ISNULL([Pagamento], 0) = @Pagamento)
+ORDER BY [Data Vencimento], [N Controle]
+GO
+CREATE PROCEDURE [Calendario_Recebimento_Filtra_Grade]
+@DataInicial datetime = NULL,
+@DataFinal datetime = NULL,
+@Pesquisa varchar(100) = NULL,
+@Loja int = NULL,
+@Compensado bit = 0,
+@Todos bit = 0
+AS
+SELECT CAST(0 AS bit) AS [Marcar], [N Controle], [Compensado], [Tipo Pagamento], [Data Vencimento], [Valor Total], [Taxa], [Valor Líquido], ([Valor Total] - [Valor Líquido]) AS [Valor Taxa],
+[Conta Depósito], [Nome Conta], [Data Caixa], [Nº Caixa], [Nº Fechamento], [Cartão], [Ticket], [Data/Hora Abertura], [Plano Contas 1], [Plano Contas 2], [NumeroDocumentoDebitoAutomatico], [DebitoAutomaticoCancelado]
+FROM [Recebimentos]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Data Caixa' AND [Data Caixa] >= @DataInicial AND [Data Caixa] < DATEADD(day, 1, @DataFinal))
+  OR (ISNULL(@Pesquisa, '') <> 'Data Caixa' AND [Data Vencimento] >= @DataInicial AND [Data Vencimento] < DATEADD(day, 1, @DataFinal)))
+AND (@Todos = 1 OR ISNULL([Compensado], 0) = @Compensado)
+ORDER BY [Data Vencimento], [Tipo Pagamento]
+GO
