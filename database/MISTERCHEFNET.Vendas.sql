@@ -24,3 +24,14 @@ CREATE PROCEDURE [VisualizaComissoesLimpa]
 AS
 DELETE FROM [Visualiza Comissões Pendentes]
 GO
+CREATE PROCEDURE [Visualiza_Produtos_Select]
+@CodigoVendedor int = 0,
+@Loja int = NULL
+AS
+-- @CodigoVendedor 0: the products every seller sold
+SELECT V.[Grupo], V.[Subgrupo], V.[Código Produto], V.[Nome Produto], SUM(V.[Quantidade]) AS [Quantidade], MAX(E.[Quantidade Estoque]) AS [Estoque], MAX(E.[Unidade]) AS [Unidade]
+FROM [Visualiza Produtos Vendidos] V LEFT JOIN [Estoque] E ON E.[Código Produto] = V.[Código Produto] AND E.[Loja] = @Loja
+WHERE (ISNULL(@CodigoVendedor, 0) = 0 OR V.[Garçom] = CAST(@CodigoVendedor AS varchar(20)))
+GROUP BY V.[Grupo], V.[Subgrupo], V.[Código Produto], V.[Nome Produto]
+ORDER BY V.[Grupo], V.[Subgrupo], V.[Nome Produto]
+GO
