@@ -594,12 +594,17 @@ CREATE TABLE [Cartões Pagos] (
 [Data Caixa] datetime NULL,
 [Loja] int NULL,
 [Periodo] varchar(100) NULL,
-[Período] varchar(100) NULL
+[Período] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Nº Caixa] int NULL
 )
 GO
 CREATE TABLE [Cartões Pagos Local] (
 [Nº Caixa] int NULL,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Cartão] decimal(18,4) NULL,
+[Nº Cupom] int NULL,
+[Loja] int NULL
 )
 GO
 CREATE TABLE [cep] (
@@ -893,7 +898,9 @@ CREATE TABLE [Comissões Local] (
 [Entrega_Programada] bit NULL DEFAULT 0,
 [Código Vendedor] int NULL,
 [Nº Cupom] int NULL,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Nº Caixa] int NULL,
+[Loja] int NULL
 )
 GO
 CREATE TABLE [Composições] (
@@ -1883,8 +1890,8 @@ GO
 CREATE TABLE [Conta Corrente Assinada] (
 [Data Operação] datetime NULL,
 [Data Caixa] datetime NULL,
-[Entrada] bit NULL DEFAULT 0,
-[Saida] bit NULL DEFAULT 0,
+[Entrada] decimal(18,4) NULL DEFAULT 0,
+[Saida] decimal(18,4) NULL DEFAULT 0,
 [Saldo] decimal(18,4) NULL,
 [Nº Cupom] int NULL,
 [Nº Caixa] int NULL,
@@ -2290,7 +2297,12 @@ CREATE TABLE [Descontos] (
 )
 GO
 CREATE TABLE [Descontos Local] (
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Nº Cupom] int NULL,
+[Nº Caixa] int NULL,
+[Loja] int NULL,
+[Valor Desconto] decimal(18,4) NULL,
+[Código Validador] int NULL
 )
 GO
 CREATE TABLE [Descontos Subgrupos] (
@@ -2531,7 +2543,11 @@ CREATE TABLE [ECF Log] (
 [CreditoICMS] decimal(18,4) NULL,
 [BaseCalcCOFINS] decimal(18,4) NULL,
 [MovimentaEstoque] decimal(18,4) NULL,
-[GuidVenda] varchar(50) NULL
+[GuidVenda] varchar(50) NULL,
+[Nº Cupom] int NULL,
+[Data Caixa] datetime NULL,
+[Loja] int NULL,
+[Protocolo_NFe] varchar(100) NULL
 )
 GO
 CREATE TABLE [ECF Log Local] (
@@ -2619,7 +2635,10 @@ CREATE TABLE [ECF Log Local] (
 [Ticket] decimal(18,4) NULL,
 [ContraVale] varchar(100) NULL,
 [Assinada] varchar(100) NULL,
-[Cortesia] varchar(100) NULL
+[Cortesia] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Data Caixa] datetime NULL,
+[Loja] int NULL
 )
 GO
 CREATE TABLE [ECFs] (
