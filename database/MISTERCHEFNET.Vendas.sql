@@ -167,3 +167,27 @@ AS
 UPDATE [ECF Log] SET [Protocolo_NFe] = @ProtocoloNFe WHERE [chave_nfe] = @ChaveNFe
 UPDATE [ECF Log Local] SET [Protocolo_NFe] = @ProtocoloNFe WHERE [chave_nfe] = @ChaveNFe
 GO
+CREATE PROCEDURE [Visualiza_Comissoes_Select]
+AS
+SELECT [Código Vendedor], [Nome Vendedor], [Total Produtos], [Esperado], [Realizado], [Repique], [Total], [Receber]
+FROM [Visualiza Comissões Pendentes] ORDER BY [Nome Vendedor]
+GO
+CREATE PROCEDURE [Visualiza_Produtos_Promotor_Select]
+@Promotor varchar(100) = NULL
+AS
+SELECT [Grupo], [Subgrupo], [Código Produto], [Nome Produto], SUM([Quantidade]) AS [Quantidade], SUM([Créditos]) AS [Créditos]
+FROM [Visualiza Produtos Vendidos] WHERE [Promotor] = @Promotor
+GROUP BY [Grupo], [Subgrupo], [Código Produto], [Nome Produto]
+ORDER BY [Grupo], [Subgrupo], [Nome Produto]
+GO
+CREATE PROCEDURE [VisualizaCaixas]
+AS
+SELECT
+SUM(CASE WHEN [tipo pagamento] = 'DINHEIRO' THEN [valor total] ELSE 0 END) AS [DINHEIRO],
+SUM(CASE WHEN [tipo pagamento] = 'CHEQUE' THEN [valor total] ELSE 0 END) AS [CHEQUE],
+SUM(CASE WHEN ISNULL([cartão], 0) = 1 THEN [valor total] ELSE 0 END) AS [CARTAO],
+SUM(CASE WHEN ISNULL([ticket], 0) = 1 THEN [valor total] ELSE 0 END) AS [TICKET]
+FROM [Caixa Local]
+WHERE ISNULL([sangria], 0) = 0
+HAVING COUNT(*) > 0
+GO

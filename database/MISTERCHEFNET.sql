@@ -5762,7 +5762,7 @@ CREATE TABLE [Tickets] (
 [Tipo Pagamento] bit NULL DEFAULT 0,
 [Data Atualização] datetime NULL,
 [Desconto] decimal(18,4) NULL,
-[Dia da Semana] int NULL,
+[Dia da Semana] varchar(20) NULL,
 [No Dias] int NULL,
 [Operador] varchar(100) NULL,
 [Taxa Bancária] decimal(18,4) NULL,
@@ -13271,61 +13271,77 @@ SELECT [Código Ticket], [Nome Ticket], [No Dias], [Desconto], [Dia da Semana], 
 FROM [Tickets] WHERE [Loja] = @Loja ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Tickets_Delete_Registro]
-@Código_Ticket decimal(18,4) = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@CodigoTicket decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Tickets] WHERE [Código Ticket] = @Código_Ticket
+DELETE FROM [Tickets] WHERE [Código Ticket] = @CodigoTicket AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Tickets_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets]
+SELECT [Código Ticket], [Nome Ticket], [No Dias], [Desconto], [Dia da Semana], [Taxa Bancária]
+FROM [Tickets]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Código Ticket' AND [Código Ticket] = @BuscaRapida)
+  OR (@Pesquisa = 'No de Dias' AND [No Dias] = @BuscaRapida)
+  OR (@Pesquisa = 'Desconto' AND [Desconto] = @BuscaRapida))
+ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Tickets_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets]
+SELECT [Código Ticket], [Nome Ticket], [No Dias], [Desconto], [Dia da Semana], [Taxa Bancária]
+FROM [Tickets]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Nome Ticket' AND [Nome Ticket] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Dia da Semana p/ Depósito' AND [Dia da Semana] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida))
+ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Tickets_Inserir_Registro]
-@Nome_Ticket varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@NDias decimal(18,4) = NULL,
-@DescontoOperadora decimal(18,4) = NULL,
-@Dia_da_Semana int = NULL,
-@Taxa_Bancária decimal(18,4) = NULL,
-@ConfigLoja decimal(18,4) = NULL,
-@GUID varchar(255) = NULL
+@NomeTicket varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@NumeroDias int = NULL,
+@Desconto decimal(18,4) = NULL,
+@DiaSemanaDeposito varchar(20) = NULL,
+@TaxaBancaria decimal(18,4) = NULL,
+@Loja int = NULL,
+@GUID varchar(50) = NULL
 AS
-INSERT INTO [Tickets] ([Nome Ticket], [Operador], [Dia da Semana], [Taxa Bancária]) VALUES (@Nome_Ticket, @Operador, @Dia_da_Semana, @Taxa_Bancária)
+DECLARE @CodigoTicket decimal(18,4)
+SELECT @CodigoTicket = ISNULL(MAX([Código Ticket]), 0) + 1 FROM [Tickets] WHERE [Loja] = @Loja
+INSERT INTO [Tickets] ([Código Ticket], [Nome Ticket], [Operador], [Data Atualização], [No Dias], [Desconto], [Dia da Semana], [Taxa Bancária], [Loja], [GUID])
+VALUES (@CodigoTicket, @NomeTicket, @Operador, GETDATE(), @NumeroDias, @Desconto, @DiaSemanaDeposito, @TaxaBancaria, @Loja, @GUID)
 GO
 CREATE PROCEDURE [Tickets_Seleciona_Registro]
-@Codigo float = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@CodigoTicket decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [Tickets] WHERE [Código Ticket] = @CodigoTicket AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Tickets_Seleciona_Registro_GUID]
-@Codigo float = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@GUID varchar(50) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [Tickets] WHERE [GUID] = @GUID AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Tickets_Update_Registro]
-@Nome_Ticket varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@NDias decimal(18,4) = NULL,
-@DescontoOperadora decimal(18,4) = NULL,
-@Dia_da_Semana int = NULL,
-@Taxa_Bancária decimal(18,4) = NULL,
-@Código_Ticket decimal(18,4) = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@NomeTicket varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NumeroDias int = NULL,
+@Desconto decimal(18,4) = NULL,
+@DiaSemanaDeposito varchar(20) = NULL,
+@TaxaBancaria decimal(18,4) = NULL,
+@CodigoTicket decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-UPDATE [Tickets] SET [Nome Ticket] = @Nome_Ticket, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Dia da Semana] = @Dia_da_Semana, [Taxa Bancária] = @Taxa_Bancária WHERE [Código Ticket] = @Código_Ticket
+UPDATE [Tickets] SET [Nome Ticket] = @NomeTicket, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [No Dias] = @NumeroDias, [Desconto] = @Desconto, [Dia da Semana] = @DiaSemanaDeposito, [Taxa Bancária] = @TaxaBancaria
+WHERE [Código Ticket] = @CodigoTicket AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [TimesFutebol_CarregaGrade]
 @p1 varchar(255) = NULL,
