@@ -251,7 +251,8 @@ CREATE TABLE [Bairros] (
 [Código Loja] int NULL,
 [Código Bairro] int NULL,
 [Data Atualização] datetime NULL,
-[Operador] varchar(100) NULL
+[Operador] varchar(100) NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Balcao Pendente] (
@@ -6275,57 +6276,73 @@ AS
 UPDATE [Area_Loja] SET [NOME_AREA] = @NOME_AREA, [Operador] = @Operador WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Bairros_Carrega_Grade]
-@p1 decimal(18,4) = NULL
+@Loja int = 0
 AS
-SELECT * FROM [Bairros]
+-- @Loja 0: the neighbourhoods of every store
+SELECT B.[Código Bairro], B.[Bairro], L.[NOME LOJA] AS [Loja Atendente], B.[Código Loja], B.[Operador], B.[Data Atualização]
+FROM [Bairros] B LEFT JOIN [Lojas] L ON L.[Código Loja] = B.[Código Loja]
+WHERE ISNULL(@Loja, 0) = 0 OR B.[Código Loja] = @Loja
+ORDER BY B.[Bairro]
 GO
 CREATE PROCEDURE [Bairros_Delete_Registro]
-@Código_Bairro int = NULL
+@CodigoBairro int = NULL
 AS
-DELETE FROM [Bairros] WHERE [Código Bairro] = @Código_Bairro
+DELETE FROM [Bairros] WHERE [Código Bairro] = @CodigoBairro
 GO
 CREATE PROCEDURE [Bairros_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Bairros]
+SELECT B.[Código Bairro], B.[Bairro], L.[NOME LOJA] AS [Loja Atendente], B.[Código Loja], B.[Operador], B.[Data Atualização]
+FROM [Bairros] B LEFT JOIN [Lojas] L ON L.[Código Loja] = B.[Código Loja]
+WHERE (@Pesquisa = 'Código Bairro' AND B.[Código Bairro] = @BuscaRapida)
+   OR (@Pesquisa = 'Loja Atendente' AND B.[Código Loja] = @BuscaRapida)
+ORDER BY B.[Bairro]
 GO
 CREATE PROCEDURE [Bairros_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
-@Codigo varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Bairros]
+SELECT B.[Código Bairro], B.[Bairro], L.[NOME LOJA] AS [Loja Atendente], B.[Código Loja], B.[Operador], B.[Data Atualização]
+FROM [Bairros] B LEFT JOIN [Lojas] L ON L.[Código Loja] = B.[Código Loja]
+WHERE (@Pesquisa = 'Bairro' AND B.[Bairro] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Operador' AND B.[Operador] LIKE @BuscaRapida)
+ORDER BY B.[Bairro]
 GO
 CREATE PROCEDURE [Bairros_Inserir_Registro]
-@Bairro varchar(255) = NULL,
-@NomeLojaAtendente decimal(18,4) = NULL,
-@Operador varchar(255) = NULL,
-@GUID varchar(255) = NULL
+@Bairro varchar(100) = NULL,
+@CodigoLojaAtendente int = NULL,
+@Operador varchar(100) = NULL,
+@GUID varchar(50) = NULL
 AS
-INSERT INTO [Bairros] ([Bairro], [Operador]) VALUES (@Bairro, @Operador)
+DECLARE @CodigoBairro int
+SELECT @CodigoBairro = ISNULL(MAX([Código Bairro]), 0) + 1 FROM [Bairros]
+INSERT INTO [Bairros] ([Código Bairro], [Bairro], [Código Loja], [Operador], [Data Atualização], [GUID])
+VALUES (@CodigoBairro, @Bairro, @CodigoLojaAtendente, @Operador, GETDATE(), @GUID)
 GO
 CREATE PROCEDURE [Bairros_Seleciona_Lojas]
 AS
-SELECT * FROM [Bairros]
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja] FROM [Lojas] ORDER BY [NOME LOJA]
 GO
 CREATE PROCEDURE [Bairros_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL
+@CodigoBairro int = NULL
 AS
-SELECT * FROM [Bairros]
+SELECT * FROM [Bairros] WHERE [Código Bairro] = @CodigoBairro
 GO
 CREATE PROCEDURE [Bairros_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Bairros]
+SELECT * FROM [Bairros] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Bairros_Update_Registro]
-@Bairro varchar(255) = NULL,
-@NomeLojaAtendente decimal(18,4) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Código_Bairro int = NULL
+@Bairro varchar(100) = NULL,
+@CodigoLojaAtendente int = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@CodigoBairro int = NULL
 AS
-UPDATE [Bairros] SET [Bairro] = @Bairro, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Código Bairro] = @Código_Bairro
+UPDATE [Bairros] SET [Bairro] = @Bairro, [Código Loja] = @CodigoLojaAtendente, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador
+WHERE [Código Bairro] = @CodigoBairro
 GO
 CREATE PROCEDURE [BAIXA_ESTOQUE_COMODATO]
 @CodigoPedido varchar(255) = NULL,
