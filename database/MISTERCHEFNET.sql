@@ -4021,7 +4021,8 @@ CREATE TABLE [Motivos Cancelamento] (
 [Reserva] varchar(100) NULL,
 [Situação] varchar(100) NULL,
 [Código Cancelamento] int NULL,
-[Data Atualização] datetime NULL
+[Data Atualização] datetime NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Motivos Pontos Franquia] (
@@ -4033,7 +4034,8 @@ CREATE TABLE [Motivos Pontos Franquia] (
 [Codigo] float NULL,
 [Maximo] bit NULL DEFAULT 0,
 [Pesquisa] varchar(100) NULL,
-[Busca Rapida] decimal(18,4) NULL
+[Busca Rapida] decimal(18,4) NULL,
+[Data Atualização] datetime NULL
 )
 GO
 CREATE TABLE [Movimentação] (
@@ -11215,92 +11217,111 @@ SELECT * FROM [Monitor]
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Carrega_Grade]
 AS
-SELECT * FROM [Motivos Cancelamento]
+SELECT [Código Cancelamento], [Cancelamento], [Operador], [Data Atualização] FROM [Motivos Cancelamento] ORDER BY [Cancelamento]
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Delete_Registro]
-@Código_Cancelamento int = NULL
+@CodigoCancelamento int = NULL
 AS
-DELETE FROM [Motivos Cancelamento] WHERE [Código Cancelamento] = @Código_Cancelamento
+DELETE FROM [Motivos Cancelamento] WHERE [Código Cancelamento] = @CodigoCancelamento
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Motivos Cancelamento]
+-- unused: @Pesquisa (the only numeric criterion is Código Cancelamento)
+SELECT [Código Cancelamento], [Cancelamento], [Operador], [Data Atualização] FROM [Motivos Cancelamento]
+WHERE [Código Cancelamento] = @BuscaRapida ORDER BY [Cancelamento]
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Motivos Cancelamento]
+SELECT [Código Cancelamento], [Cancelamento], [Operador], [Data Atualização] FROM [Motivos Cancelamento]
+WHERE (@Pesquisa = 'Motivo' AND [Cancelamento] LIKE @BuscaRapida) OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida)
+ORDER BY [Cancelamento]
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Inserir_Registro]
-@NomeMotivo varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@GUID varchar(255) = NULL
+@Motivo varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@GUID varchar(50) = NULL
 AS
-INSERT INTO [Motivos Cancelamento] ([Operador]) VALUES (@Operador)
+DECLARE @CodigoCancelamento int
+SELECT @CodigoCancelamento = ISNULL(MAX([Código Cancelamento]), 0) + 1 FROM [Motivos Cancelamento]
+INSERT INTO [Motivos Cancelamento] ([Código Cancelamento], [Cancelamento], [Operador], [Data Atualização], [GUID])
+VALUES (@CodigoCancelamento, @Motivo, @Operador, GETDATE(), @GUID)
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Seleciona_Registro]
-@Código_Cancelamento int = NULL
+@CodigoCancelamento int = NULL
 AS
-SELECT * FROM [Motivos Cancelamento] WHERE (@Código_Cancelamento IS NULL OR [Código Cancelamento] = @Código_Cancelamento)
+SELECT * FROM [Motivos Cancelamento] WHERE [Código Cancelamento] = @CodigoCancelamento
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Seleciona_Registro_GUID]
-@Código_Cancelamento int = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Motivos Cancelamento] WHERE (@Código_Cancelamento IS NULL OR [Código Cancelamento] = @Código_Cancelamento)
+SELECT * FROM [Motivos Cancelamento] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Update_Registro]
-@NomeMotivo varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Código_Cancelamento int = NULL
+@Motivo varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@CodigoCancelamento int = NULL
 AS
-UPDATE [Motivos Cancelamento] SET [Operador] = @Operador, [Data Atualização] = @Data_Atualização WHERE [Código Cancelamento] = @Código_Cancelamento
+UPDATE [Motivos Cancelamento] SET [Cancelamento] = @Motivo, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao WHERE [Código Cancelamento] = @CodigoCancelamento
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Carrega_Grade]
 AS
-SELECT * FROM [Motivos Pontos Franquia]
+SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto], [Operador], [Data Atualização] FROM [Motivos Pontos Franquia] ORDER BY [Nome Motivo]
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Delete_Registro]
+@CodigoMotivo int = NULL
 AS
-DELETE FROM [Motivos Pontos Franquia]
+DELETE FROM [Motivos Pontos Franquia] WHERE [Código Motivo] = @CodigoMotivo
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Filtra_Grade_Numero]
-@Pesquisa varchar(255) = NULL,
-@Busca_Rapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida decimal(18,4) = NULL
 AS
-SELECT * FROM [Motivos Pontos Franquia]
+SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto], [Operador], [Data Atualização] FROM [Motivos Pontos Franquia]
+WHERE (@Pesquisa = 'Código' AND [Código Motivo] = @BuscaRapida) OR (@Pesquisa = 'Pontos' AND [Quantidade Ponto] = @BuscaRapida)
+ORDER BY [Nome Motivo]
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
-@Busca_Rapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Motivos Pontos Franquia]
+-- unused: @Pesquisa (the only text criterion is Motivo)
+SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto], [Operador], [Data Atualização] FROM [Motivos Pontos Franquia]
+WHERE [Nome Motivo] LIKE @BuscaRapida ORDER BY [Nome Motivo]
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Inserir_Registro]
-@p1 datetime = NULL,
-@Operador varchar(255) = NULL,
-@Nome_Motivo varchar(255) = NULL,
-@Qtde_Pontos decimal(18,4) = NULL
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NomeMotivo varchar(255) = NULL,
+@QuantidadePontos decimal(18,4) = NULL
 AS
-INSERT INTO [Motivos Pontos Franquia] ([Operador], [Nome Motivo], [Qtde Pontos]) VALUES (@Operador, @Nome_Motivo, @Qtde_Pontos)
+DECLARE @CodigoMotivo int
+SELECT @CodigoMotivo = ISNULL(MAX([Código Motivo]), 0) + 1 FROM [Motivos Pontos Franquia]
+INSERT INTO [Motivos Pontos Franquia] ([Código Motivo], [Data Atualização], [Operador], [Nome Motivo], [Quantidade Ponto])
+VALUES (@CodigoMotivo, @DataAtualizacao, @Operador, @NomeMotivo, @QuantidadePontos)
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Seleciona_Registro]
-@Codigo float = NULL,
-@Maximo bit = NULL
+@CodigoMotivo int = NULL,
+@Maximo bit = 0
 AS
-SELECT * FROM [Motivos Pontos Franquia] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+-- @Maximo 1: the last motive saved
+IF @Maximo = 1
+SELECT @CodigoMotivo = MAX([Código Motivo]) FROM [Motivos Pontos Franquia]
+SELECT * FROM [Motivos Pontos Franquia] WHERE [Código Motivo] = @CodigoMotivo
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Update_Registro]
-@Código_Motivo int = NULL,
-@p2 datetime = NULL,
-@Operador varchar(255) = NULL,
-@Nome_Motivo varchar(255) = NULL,
-@Qtde_Pontos decimal(18,4) = NULL
+@CodigoMotivo int = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NomeMotivo varchar(255) = NULL,
+@QuantidadePontos decimal(18,4) = NULL
 AS
-UPDATE [Motivos Pontos Franquia] SET [Operador] = @Operador, [Nome Motivo] = @Nome_Motivo, [Qtde Pontos] = @Qtde_Pontos WHERE [Código Motivo] = @Código_Motivo
+UPDATE [Motivos Pontos Franquia] SET [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Nome Motivo] = @NomeMotivo, [Quantidade Ponto] = @QuantidadePontos
+WHERE [Código Motivo] = @CodigoMotivo
 GO
 CREATE PROCEDURE [Movimentacao_Cancela_F8]
 @MESA int = NULL,
