@@ -11457,81 +11457,88 @@ INSERT INTO [NFe] ([numeroNfeOriginal], [dataNfeEmitida], [Fornecedor], [numeroN
 GO
 CREATE PROCEDURE [Observacoes_Carrega_Grade]
 AS
-SELECT * FROM [Observações]
+SELECT [Código Observação], [Observação], [Operador], [Data Atualização] FROM [Observações] ORDER BY [Observação]
 GO
 CREATE PROCEDURE [Observacoes_Carrega_Grade_Subgrupos]
-@Código_Observação int = NULL
+@CodigoObservacao int = NULL
 AS
-SELECT * FROM [Observações]
+SELECT [Subgrupo] FROM [Observações Subgrupos] WHERE [Código Observação] = @CodigoObservacao ORDER BY [Subgrupo]
 GO
 CREATE PROCEDURE [Observacoes_Carrega_Lista]
 AS
-SELECT * FROM [Observações]
+SELECT [Observação] FROM [Observações] ORDER BY [Observação]
 GO
 CREATE PROCEDURE [Observacoes_Carrega_Lista_Subgrupo]
-@SubgrupoSelect varchar(255) = NULL
+@Subgrupo varchar(100) = NULL
 AS
-SELECT * FROM [Observações]
+SELECT DISTINCT O.[Observação] FROM [Observações] O INNER JOIN [Observações Subgrupos] S ON S.[Código Observação] = O.[Código Observação]
+WHERE S.[Subgrupo] = @Subgrupo ORDER BY O.[Observação]
 GO
 CREATE PROCEDURE [Observacoes_Deleta_Subgrupo]
-@Código_Observação int = NULL,
-@p2 varchar(255) = NULL
+@CodigoObservacao int = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-DELETE FROM [Observações] WHERE [Código Observação] = @Código_Observação
+-- @Subgrupo '': every subgroup of the observation
+DELETE FROM [Observações Subgrupos] WHERE [Código Observação] = @CodigoObservacao AND (ISNULL(@Subgrupo, '') = '' OR [Subgrupo] = @Subgrupo)
 GO
 CREATE PROCEDURE [Observacoes_Delete_Registro]
-@Código_Observação int = NULL
+@CodigoObservacao int = NULL
 AS
-DELETE FROM [Observações] WHERE [Código Observação] = @Código_Observação
+DELETE FROM [Observações Subgrupos] WHERE [Código Observação] = @CodigoObservacao
+DELETE FROM [Observações] WHERE [Código Observação] = @CodigoObservacao
 GO
 CREATE PROCEDURE [Observacoes_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Observações]
+-- unused: @Pesquisa (the only numeric criterion is Código Observação)
+SELECT [Código Observação], [Observação], [Operador], [Data Atualização] FROM [Observações]
+WHERE [Código Observação] = @BuscaRapida ORDER BY [Observação]
 GO
 CREATE PROCEDURE [Observacoes_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Observações]
+SELECT [Código Observação], [Observação], [Operador], [Data Atualização] FROM [Observações]
+WHERE (@Pesquisa = 'Observação' AND [Observação] LIKE @BuscaRapida) OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida)
+ORDER BY [Observação]
 GO
 CREATE PROCEDURE [Observacoes_Inserir_Registro]
-@Código_Observação int = NULL,
-@NomeObservacao varchar(255) = NULL,
-@Operador varchar(255) = NULL
+@CodigoObservacao int = NULL,
+@Observacao varchar(255) = NULL,
+@Operador varchar(100) = NULL
 AS
-INSERT INTO [Observações] ([Código Observação], [Operador]) VALUES (@Código_Observação, @Operador)
+INSERT INTO [Observações] ([Código Observação], [Observação], [Operador], [Data Atualização]) VALUES (@CodigoObservacao, @Observacao, @Operador, GETDATE())
 GO
 CREATE PROCEDURE [Observacoes_Inserir_Subgrupo]
-@Código_Observação int = NULL,
-@Subgrupo varchar(255) = NULL
+@CodigoObservacao int = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-INSERT INTO [Observações] ([Código Observação], [Subgrupo]) VALUES (@Código_Observação, @Subgrupo)
+INSERT INTO [Observações Subgrupos] ([Código Observação], [Subgrupo]) VALUES (@CodigoObservacao, @Subgrupo)
 GO
 CREATE PROCEDURE [Observacoes_Seleciona_Registo]
-@Código int = NULL
+@CodigoObservacao int = NULL
 AS
-SELECT * FROM [Observações] WHERE (@Código IS NULL OR [Código] = @Código)
+SELECT * FROM [Observações] WHERE [Código Observação] = @CodigoObservacao
 GO
 CREATE PROCEDURE [Observacoes_Update_Registro]
-@NomeObservacao varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Código_Observação int = NULL
+@Observacao varchar(255) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@CodigoObservacao int = NULL
 AS
-UPDATE [Observações] SET [Operador] = @Operador, [Data Atualização] = @Data_Atualização WHERE [Código Observação] = @Código_Observação
+UPDATE [Observações] SET [Observação] = @Observacao, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao WHERE [Código Observação] = @CodigoObservacao
 GO
 CREATE PROCEDURE [Observacoes_Verifica_Codigo_Existente]
-@Código_Observação int = NULL
+@CodigoObservacao int = NULL
 AS
-SELECT * FROM [Observações] WHERE (@Código_Observação IS NULL OR [Código Observação] = @Código_Observação)
+SELECT [Código Observação] FROM [Observações] WHERE [Código Observação] = @CodigoObservacao
 GO
 CREATE PROCEDURE [Observacoes_Verifica_Subgrupo_Cadastrado]
-@Código_Observação int = NULL,
-@Subgrupos varchar(255) = NULL
+@CodigoObservacao int = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-SELECT * FROM [Observações] WHERE (@Código_Observação IS NULL OR [Código Observação] = @Código_Observação)
+SELECT [Subgrupo] FROM [Observações Subgrupos] WHERE [Código Observação] = @CodigoObservacao AND [Subgrupo] = @Subgrupo
 GO
 CREATE PROCEDURE [Operacao_Central_Entrega_Delete]
 @NumeroCupom decimal(18,4) = NULL,
