@@ -31,3 +31,14 @@ AND ((@Pesquisa = 'Data Caixa' AND [Data Caixa] >= @DataInicial AND [Data Caixa]
 AND (@Todos = 1 OR ISNULL([Compensado], 0) = @Compensado)
 ORDER BY [Data Vencimento], [Tipo Pagamento]
 GO
+CREATE PROCEDURE [Seleciona_Contas_Deposito]
+@Loja int = NULL
+AS
+SELECT [Código Conta], [Nome Conta] FROM [Contas Financeiras] WHERE [Loja] = @Loja ORDER BY [Nome Conta]
+GO
+CREATE PROCEDURE [Seleciona_Agencia_Conta]
+@CodigoConta int = NULL,
+@Loja int = NULL
+AS
+SELECT [Agencia], [Conta Corrente], [Nome Agencia] FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
+GO

@@ -3171,7 +3171,9 @@ CREATE TABLE [Formas de Pagamento] (
 [Plano de Contas 2] varchar(100) NULL,
 [Loja] int NULL,
 [Código Forma Pagamento] int NULL,
-[Operador] varchar(100) NULL
+[Operador] varchar(100) NULL,
+[Conta p/ Depósito] int NULL,
+[Data Atualização] datetime NULL
 )
 GO
 CREATE TABLE [FormasDePagamentoECF] (
@@ -9822,74 +9824,93 @@ AS
 UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento]
+SELECT F.[Código Forma Pagamento], F.[Nome Forma Pagamento], C.[Nome Conta], F.[Plano de Contas 1], F.[Plano de Contas 2], F.[Conta p/ Depósito], F.[Operador]
+FROM [Formas de Pagamento] F LEFT JOIN [Contas Financeiras] C ON C.[Código Conta] = F.[Conta p/ Depósito] AND C.[Loja] = F.[Loja]
+WHERE F.[Loja] = @Loja ORDER BY F.[Nome Forma Pagamento]
 GO
 CREATE PROCEDURE [Formas_Pagamento_Deleta_Registro]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Formas de Pagamento] WHERE [Loja] = @Loja
+DELETE FROM [Formas de Pagamento] WHERE [Código Forma Pagamento] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Conta_Deposito]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida2 decimal(18,4) = NULL,
+@Pesquisa varchar(100) = NULL,
+@ContaDeposito int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the criterion is always Conta p/ Depósito)
+SELECT F.[Código Forma Pagamento], F.[Nome Forma Pagamento], C.[Nome Conta], F.[Plano de Contas 1], F.[Plano de Contas 2], F.[Conta p/ Depósito], F.[Operador]
+FROM [Formas de Pagamento] F LEFT JOIN [Contas Financeiras] C ON C.[Código Conta] = F.[Conta p/ Depósito] AND C.[Loja] = F.[Loja]
+WHERE F.[Loja] = @Loja AND F.[Conta p/ Depósito] = @ContaDeposito ORDER BY F.[Nome Forma Pagamento]
 GO
 CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Numero]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL,
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the only numeric criterion is Código)
+SELECT F.[Código Forma Pagamento], F.[Nome Forma Pagamento], C.[Nome Conta], F.[Plano de Contas 1], F.[Plano de Contas 2], F.[Conta p/ Depósito], F.[Operador]
+FROM [Formas de Pagamento] F LEFT JOIN [Contas Financeiras] C ON C.[Código Conta] = F.[Conta p/ Depósito] AND C.[Loja] = F.[Loja]
+WHERE F.[Loja] = @Loja AND F.[Código Forma Pagamento] = @BuscaRapida ORDER BY F.[Nome Forma Pagamento]
 GO
 CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT F.[Código Forma Pagamento], F.[Nome Forma Pagamento], C.[Nome Conta], F.[Plano de Contas 1], F.[Plano de Contas 2], F.[Conta p/ Depósito], F.[Operador]
+FROM [Formas de Pagamento] F LEFT JOIN [Contas Financeiras] C ON C.[Código Conta] = F.[Conta p/ Depósito] AND C.[Loja] = F.[Loja]
+WHERE F.[Loja] = @Loja
+AND ((@Pesquisa = 'Forma de Pagamento' AND F.[Nome Forma Pagamento] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Plano de Contas 1' AND F.[Plano de Contas 1] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Plano de Contas 2' AND F.[Plano de Contas 2] LIKE @BuscaRapida))
+ORDER BY F.[Nome Forma Pagamento]
 GO
 CREATE PROCEDURE [Formas_Pagamento_Inserir]
-@Pagamento varchar(255) = NULL,
-@ContaDeposito decimal(18,4) = NULL,
-@PlanoContas1 varchar(255) = NULL,
-@PlanoContas2 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@NomeFormaPagamento varchar(100) = NULL,
+@ContaDeposito int = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Formas de Pagamento] ([Operador], [Loja]) VALUES (@Operador, @Loja)
+DECLARE @Codigo int
+SELECT @Codigo = ISNULL(MAX([Código Forma Pagamento]), 0) + 1 FROM [Formas de Pagamento] WHERE [Loja] = @Loja
+INSERT INTO [Formas de Pagamento] ([Código Forma Pagamento], [Nome Forma Pagamento], [Conta p/ Depósito], [Plano de Contas 1], [Plano de Contas 2], [Operador], [Data Atualização], [Loja])
+VALUES (@Codigo, @NomeFormaPagamento, @ContaDeposito, @PlanoContas1, @PlanoContas2, @Operador, GETDATE(), @Loja)
 GO
 CREATE PROCEDURE [Formas_Pagamento_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Formas de Pagamento] WHERE [Código Forma Pagamento] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Seleciona_Registro_Maximo]
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Formas de Pagamento] WHERE [Loja] = @Loja AND [Código Forma Pagamento] = (SELECT MAX([Código Forma Pagamento]) FROM [Formas de Pagamento] WHERE [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Formas_Pagamento_Update]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL,
-@Pagamento varchar(255) = NULL,
-@ContaDeposito decimal(18,4) = NULL,
-@PlanoContas1 varchar(255) = NULL,
-@PlanoContas2 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@p8 datetime = NULL
+@NomeFormaPagamento varchar(100) = NULL,
+@ContaDeposito int = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Formas de Pagamento] SET [Operador] = @Operador WHERE [Loja] = @Loja
+UPDATE [Formas de Pagamento] SET [Nome Forma Pagamento] = @NomeFormaPagamento, [Conta p/ Depósito] = @ContaDeposito, [Plano de Contas 1] = @PlanoContas1, [Plano de Contas 2] = @PlanoContas2, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao
+WHERE [Código Forma Pagamento] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Verifica_Cadastrada]
-@Pagamento varchar(255) = NULL,
+@NomeFormaPagamento varchar(100) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Forma Pagamento] FROM [Formas de Pagamento] WHERE [Nome Forma Pagamento] = @NomeFormaPagamento AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Fornecedores_Carrega_Grade]
 AS
@@ -11696,16 +11717,22 @@ AS
 SELECT * FROM [Lojas] WHERE (@LOJA IS NULL OR [Loja] = @LOJA)
 GO
 CREATE PROCEDURE [Pagamento_Seleciona_Cartoes_Credito]
-@ConsumacaoServico decimal(18,4) = NULL,
-@p2 varchar(255) = NULL
+@Loja int = NULL,
+@CodigoCartao varchar(20) = NULL
 AS
+-- @CodigoCartao '': every card of the store
 SELECT * FROM [Cartões Crédito]
+WHERE [Loja] = @Loja AND (ISNULL(@CodigoCartao, '') = '' OR [Código Cartão] = @CodigoCartao)
+ORDER BY [Nome Cartão]
 GO
 CREATE PROCEDURE [Pagamento_Seleciona_Tickets]
-@ConfigLoja decimal(18,4) = NULL,
-@Código_Ticket decimal(18,4) = NULL
+@Loja int = NULL,
+@CodigoTicket varchar(20) = NULL
 AS
-SELECT * FROM [Tickets] WHERE (@Código_Ticket IS NULL OR [Código Ticket] = @Código_Ticket)
+-- @CodigoTicket '': every ticket of the store
+SELECT * FROM [Tickets]
+WHERE [Loja] = @Loja AND (ISNULL(@CodigoTicket, '') = '' OR [Código Ticket] = @CodigoTicket)
+ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Pedido_Compra_Busca_NF]
 @NUMERO_NF int = NULL,
