@@ -56,3 +56,9 @@ SELECT @CodigoCartao = ISNULL(MAX([Código Cartão]), 0) + 1 FROM [Cartões Cré
 INSERT INTO [Cartões Crédito] ([GUID], [Código Cartão], [Nome Cartão], [Operador], [Data Atualização], [No Dias], [Desconto], [Fechar Data Caixa], [Loja], [Tipo Cartão], [Operadora], [OperadoraCartao])
 VALUES (@GUID, @CodigoCartao, @NomeCartao, @Operador, GETDATE(), @NumeroDias, @Desconto, @FecharDataCaixa, @Loja, @TipoCartao, @Operadora, @OperadoraCartao)
 GO
+CREATE PROCEDURE [Unidades_Update]
+@Codigo int = NULL,
+@Descricao varchar(255) = NULL
+AS
+UPDATE [Unidades] SET [descricao] = @Descricao WHERE [id] = @Codigo
+GO

@@ -8653,42 +8653,44 @@ INSERT INTO [Cotação Lojas] ([Código Cotação]) VALUES (@Código_Cotação)
 GO
 CREATE PROCEDURE [CST_Carrega_Grade]
 AS
-SELECT * FROM [CST]
+SELECT [Código CST], [Nome CST], [CSOSN_Entrada], [Operador], [Data Atualização] FROM [CST] ORDER BY [CSOSN_Entrada], [Código CST]
 GO
 CREATE PROCEDURE [CST_Deleta_Registro]
-@Codigo int = NULL
+@CodigoCST int = NULL
 AS
-DELETE FROM [CST] WHERE [Codigo] = @Codigo
+DELETE FROM [CST] WHERE [Código CST] = @CodigoCST
 GO
 CREATE PROCEDURE [CST_Filtra_Grade]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [CST]
+SELECT [Código CST], [Nome CST], [CSOSN_Entrada], [Operador], [Data Atualização] FROM [CST]
+WHERE (@Pesquisa = 'Código CST' AND [Código CST] = @BuscaRapida) OR (@Pesquisa = 'Nome CST' AND [Nome CST] LIKE @BuscaRapida)
+ORDER BY [CSOSN_Entrada], [Código CST]
 GO
 CREATE PROCEDURE [CST_Inserir_Registro]
-@Codigo int = NULL,
-@Nome_CST varchar(255) = NULL,
-@p3 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@CSOSN bit = NULL
+@CodigoCST int = NULL,
+@NomeCST varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@CSOSN bit = 0
 AS
-INSERT INTO [CST] ([Codigo], [Nome CST], [Operador]) VALUES (@Codigo, @Nome_CST, @Operador)
+INSERT INTO [CST] ([Código CST], [Nome CST], [Data Atualização], [Operador], [CSOSN_Entrada]) VALUES (@CodigoCST, @NomeCST, @DataAtualizacao, @Operador, @CSOSN)
 GO
 CREATE PROCEDURE [CST_Seleciona_Registro]
-@Codigo int = NULL,
-@CSOSN bit = NULL
+@CodigoCST int = NULL,
+@CSOSN bit = 0
 AS
-SELECT * FROM [CST] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [CST] WHERE [Código CST] = @CodigoCST AND ISNULL([CSOSN_Entrada], 0) = @CSOSN
 GO
 CREATE PROCEDURE [CST_Update_Registro]
-@Codigo int = NULL,
-@Nome_CST varchar(255) = NULL,
-@p3 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@CSOSN bit = NULL
+@CodigoCST int = NULL,
+@NomeCST varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@CSOSN bit = 0
 AS
-UPDATE [CST] SET [Nome CST] = @Nome_CST, [Operador] = @Operador WHERE [Codigo] = @Codigo
+UPDATE [CST] SET [Nome CST] = @NomeCST, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador WHERE [Código CST] = @CodigoCST AND ISNULL([CSOSN_Entrada], 0) = @CSOSN
 GO
 CREATE PROCEDURE [Desconto_Atualiza_Infos]
 @Mesa int = NULL,
@@ -13031,47 +13033,53 @@ AS
 SELECT * FROM [Recebimentos]
 GO
 CREATE PROCEDURE [Regiao_Cadastro_Inserir]
-@Nome_regiao varchar(255) = NULL,
-@Desc varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL
+@NomeRegiao varchar(100) = NULL,
+@DescricaoRegiao varchar(100) = NULL,
+@Operador varchar(100) = NULL
 AS
-INSERT INTO [Regiao_Cadastro] ([Nome_regiao]) VALUES (@Nome_regiao)
+DECLARE @CodigoRegiao int
+SELECT @CodigoRegiao = ISNULL(MAX([CODIGO_REGIAO]), 0) + 1 FROM [Regiao]
+INSERT INTO [Regiao] ([CODIGO_REGIAO], [NOME_REGIAO], [DESC_REGIAO], [Operador], [DT_ATUALIZACAO]) VALUES (@CodigoRegiao, @NomeRegiao, @DescricaoRegiao, @Operador, GETDATE())
 GO
 CREATE PROCEDURE [Regiao_Cadastro_Update]
-@Codigo_Regiao int = NULL,
-@Nome_regiao varchar(255) = NULL,
-@Desc varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL
+@CodigoRegiao int = NULL,
+@NomeRegiao varchar(100) = NULL,
+@DescricaoRegiao varchar(100) = NULL,
+@Operador varchar(100) = NULL
 AS
-UPDATE [Regiao_Cadastro] SET [Nome_regiao] = @Nome_regiao WHERE [Codigo_Regiao] = @Codigo_Regiao
+UPDATE [Regiao] SET [NOME_REGIAO] = @NomeRegiao, [DESC_REGIAO] = @DescricaoRegiao, [Operador] = @Operador, [DT_ATUALIZACAO] = GETDATE() WHERE [CODIGO_REGIAO] = @CodigoRegiao
 GO
 CREATE PROCEDURE [Regiao_Carrega_Grade]
 AS
-SELECT * FROM [Regiao]
+SELECT [CODIGO_REGIAO], [NOME_REGIAO], [DESC_REGIAO], [Operador], [DT_ATUALIZACAO] FROM [Regiao] ORDER BY [NOME_REGIAO]
 GO
 CREATE PROCEDURE [Regiao_Deleta_Registro]
-@CODIGO_REGIAO int = NULL
+@CodigoRegiao int = NULL
 AS
-DELETE FROM [Regiao] WHERE [CODIGO_REGIAO] = @CODIGO_REGIAO
+DELETE FROM [Regiao] WHERE [CODIGO_REGIAO] = @CodigoRegiao
 GO
 CREATE PROCEDURE [Regiao_Filtra_Grade]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Regiao]
+SELECT [CODIGO_REGIAO], [NOME_REGIAO], [DESC_REGIAO], [Operador], [DT_ATUALIZACAO] FROM [Regiao]
+WHERE (@Pesquisa = 'Nome Região' AND [NOME_REGIAO] LIKE @BuscaRapida) OR (@Pesquisa = 'Descrição Região' AND [DESC_REGIAO] LIKE @BuscaRapida)
+ORDER BY [NOME_REGIAO]
 GO
 CREATE PROCEDURE [Regiao_Seleciona_Clientes]
+@CodigoRegiao int = NULL
 AS
-SELECT * FROM [Regiao]
+SELECT [Código Cliente], [Nome Cliente] FROM [Clientes] WHERE [Codigo_Regiao] = @CodigoRegiao
 GO
 CREATE PROCEDURE [Regiao_Seleciona_NOME]
+@NomeRegiao varchar(100) = NULL
 AS
-SELECT * FROM [Regiao]
+SELECT * FROM [Regiao] WHERE [NOME_REGIAO] = @NomeRegiao
 GO
 CREATE PROCEDURE [Regiao_Seleciona_Registro]
-@CODIGO_REGIAO int = NULL
+@CodigoRegiao int = NULL
 AS
-SELECT * FROM [Regiao] WHERE (@CODIGO_REGIAO IS NULL OR [CODIGO_REGIAO] = @CODIGO_REGIAO)
+SELECT * FROM [Regiao] WHERE [CODIGO_REGIAO] = @CodigoRegiao
 GO
 CREATE PROCEDURE [Relacionamento_Financeiro_Delete]
 @Codigo_Conta_Financeira int = NULL,
@@ -13572,38 +13580,44 @@ AS
 INSERT INTO [Transferencia Estoques] ([Código Produto], [Quantidade], [Preço], [Valor], [Operador], [Loja], [Código Transferencia], [Código Estoque Origem], [Código Estoque Destino], [Perdas], [Transferência], [Almoxarifado], [Processamento], [Loja Destino], [Transferência Loja], [Almoxarifado Composto], [Parte Composto]) VALUES (@Código_Produto, @Quantidade, @Preço, @Valor, @Operador, @Loja, @Código_Transferencia, @Código_Estoque_Origem, @Código_Estoque_Destino, @Perdas, @Transferência, @Almoxarifado, @Processamento, @Loja_Destino, @Transferência_Loja, @Almoxarifado_Composto, @Parte_Composto)
 GO
 CREATE PROCEDURE [Unidades_Carrega]
-@p1 decimal(18,4) = NULL
+@Codigo int = 0
 AS
-SELECT * FROM [Unidades]
+-- @Codigo 0: every unit
+SELECT [id], [unidade], [descricao] FROM [Unidades] WHERE ISNULL(@Codigo, 0) = 0 OR [id] = @Codigo ORDER BY [unidade]
 GO
 CREATE PROCEDURE [Unidades_Delete]
+@Codigo int = NULL
 AS
-DELETE FROM [Unidades]
+DELETE FROM [Unidades] WHERE [id] = @Codigo
 GO
 CREATE PROCEDURE [Unidades_Filtra]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Unidades]
+SELECT [id], [unidade], [descricao] FROM [Unidades]
+WHERE (@Pesquisa = 'Sigla' AND [unidade] LIKE @BuscaRapida) OR (@Pesquisa = 'Descrição' AND [descricao] LIKE @BuscaRapida)
+ORDER BY [unidade]
 GO
 CREATE PROCEDURE [Unidades_Inserir]
-@unidade varchar(255) = NULL,
-@descritivo varchar(255) = NULL
+@Unidade varchar(100) = NULL,
+@Descricao varchar(255) = NULL
 AS
-INSERT INTO [Unidades] ([unidade]) VALUES (@unidade)
+INSERT INTO [Unidades] ([unidade], [descricao]) VALUES (@Unidade, @Descricao)
 GO
 CREATE PROCEDURE [Unidades_Repetido]
+@Unidade varchar(100) = NULL
 AS
-SELECT * FROM [Unidades]
+SELECT [unidade] FROM [Unidades] WHERE [unidade] = @Unidade
 GO
 CREATE PROCEDURE [Unidades_Seleciona]
-@codigo decimal(18,4) = NULL
+@Codigo int = NULL
 AS
-SELECT * FROM [Unidades]
+SELECT [id], [unidade], [descricao] FROM [Unidades] WHERE [id] = @Codigo
 GO
 CREATE PROCEDURE [Unidades_Usando]
+@Unidade varchar(100) = NULL
 AS
-SELECT * FROM [Unidades]
+SELECT COUNT(*) AS [QTDEREG] FROM [Estoque] WHERE [Unidade] = @Unidade OR [Unidade Compra] = @Unidade
 GO
 CREATE PROCEDURE [Vendas_Calcula_Desconto]
 AS
