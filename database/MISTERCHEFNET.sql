@@ -3210,7 +3210,8 @@ CREATE TABLE [Fornecedores] (
 [Data Atualização] datetime NULL,
 [Endereço] varchar(255) NULL,
 [Observação] varchar(255) NULL,
-[País] varchar(100) NULL
+[País] varchar(100) NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [FTP] (
@@ -9916,101 +9917,113 @@ SELECT [Código Forma Pagamento] FROM [Formas de Pagamento] WHERE [Nome Forma Pa
 GO
 CREATE PROCEDURE [Fornecedores_Carrega_Grade]
 AS
-SELECT * FROM [Fornecedores]
+SELECT [Código Fornecedor], [Nome Fornecedor], [DDD], [Telefone], [Estado], [Cidade] FROM [Fornecedores] ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Fornecedores_Delete_Registro]
-@Código_Fornecedor int = NULL
+@CodigoFornecedor int = NULL
 AS
-DELETE FROM [Fornecedores] WHERE [Código Fornecedor] = @Código_Fornecedor
+DELETE FROM [Fornecedores] WHERE [Código Fornecedor] = @CodigoFornecedor
 GO
 CREATE PROCEDURE [Fornecedores_Filtra_Grade_Codigo]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Fornecedores]
+-- unused: @Pesquisa (the only numeric criterion is Código Fornecedor)
+SELECT [Código Fornecedor], [Nome Fornecedor], [DDD], [Telefone], [Estado], [Cidade] FROM [Fornecedores]
+WHERE [Código Fornecedor] = @BuscaRapida ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Fornecedores_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(20) = NULL
 AS
-SELECT * FROM [Fornecedores]
+SELECT [Código Fornecedor], [Nome Fornecedor], [DDD], [Telefone], [Estado], [Cidade] FROM [Fornecedores]
+WHERE (@Pesquisa = 'DDD' AND [DDD] = @BuscaRapida) OR (@Pesquisa = 'Telefone' AND [Telefone] = @BuscaRapida)
+ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Fornecedores_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Fornecedores]
+SELECT [Código Fornecedor], [Nome Fornecedor], [DDD], [Telefone], [Estado], [Cidade] FROM [Fornecedores]
+WHERE (@Pesquisa = 'Nome Fornecedor' AND [Nome Fornecedor] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'UF' AND [Estado] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Cidade' AND [Cidade] LIKE @BuscaRapida)
+ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Fornecedores_Inserir_Registro]
-@GUID varchar(255) = NULL,
-@Nome_Fornecedor varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Endereço varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@CEP varchar(255) = NULL,
-@DDI varchar(255) = NULL,
-@País varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
-@e_mail varchar(255) = NULL,
-@Contato varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@Mala_Direta varchar(255) = NULL,
-@Observação varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@www varchar(255) = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL,
-@Numero int = NULL,
+@GUID varchar(50) = NULL,
+@NomeFornecedor varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@DDI varchar(100) = NULL,
+@Pais varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@Email varchar(255) = NULL,
+@Contato varchar(100) = NULL,
+@CNPJ varchar(100) = NULL,
+@MalaDireta varchar(100) = NULL,
+@Observacao varchar(255) = NULL,
+@InscricaoEstadual varchar(20) = NULL,
+@www varchar(100) = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado varchar(20) = NULL,
+@Numero varchar(20) = NULL,
 @Complemento varchar(255) = NULL
 AS
-INSERT INTO [Fornecedores] ([Nome Fornecedor], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [e-mail], [Contato], [Mala Direta], [Observação], [www], [Numero], [Complemento]) VALUES (@Nome_Fornecedor, @Operador, @Endereço, @Bairro, @Cidade, @Estado, @CEP, @DDI, @País, @DDD, @Telefone, @Fax, @e_mail, @Contato, @Mala_Direta, @Observação, @www, @Numero, @Complemento)
+DECLARE @CodigoFornecedor int
+SELECT @CodigoFornecedor = ISNULL(MAX([Código Fornecedor]), 0) + 1 FROM [Fornecedores]
+INSERT INTO [Fornecedores] ([Código Fornecedor], [GUID], [Nome Fornecedor], [Operador], [Data Atualização], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [e-mail], [Contato], [CGC], [Mala Direta], [Observação], [Inscrição Estadual], [www], [Plano de Contas], [Plano de Contas 2], [IBGE Cidade], [IBGE Estado], [Numero], [Complemento])
+VALUES (@CodigoFornecedor, @GUID, @NomeFornecedor, @Operador, GETDATE(), @Endereco, @Bairro, @Cidade, @Estado, @CEP, @DDI, @Pais, @DDD, @Telefone, @Fax, @Email, @Contato, @CNPJ, @MalaDireta, @Observacao, @InscricaoEstadual, @www, @PlanoContas1, @PlanoContas2, @IBGECidade, NULLIF(@IBGEEstado, ''), NULLIF(@Numero, ''), @Complemento)
 GO
 CREATE PROCEDURE [Fornecedores_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL
+@CodigoFornecedor int = NULL
 AS
-SELECT * FROM [Fornecedores]
+SELECT * FROM [Fornecedores] WHERE [Código Fornecedor] = @CodigoFornecedor
 GO
 CREATE PROCEDURE [Fornecedores_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Fornecedores]
+SELECT * FROM [Fornecedores] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Fornecedores_Update_Registro]
-@Nome_Fornecedor varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Endereço varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@CEP varchar(255) = NULL,
-@DDI varchar(255) = NULL,
-@País varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
-@e_mail varchar(255) = NULL,
-@Contato varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@Mala_Direta varchar(255) = NULL,
-@Observação varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@www varchar(255) = NULL,
-@Código_Fornecedor int = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL,
-@Numero int = NULL,
+@NomeFornecedor varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@DDI varchar(100) = NULL,
+@Pais varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@Email varchar(255) = NULL,
+@Contato varchar(100) = NULL,
+@CNPJ varchar(100) = NULL,
+@MalaDireta varchar(100) = NULL,
+@Observacao varchar(255) = NULL,
+@InscricaoEstadual varchar(20) = NULL,
+@www varchar(100) = NULL,
+@CodigoFornecedor int = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado varchar(20) = NULL,
+@Numero varchar(20) = NULL,
 @Complemento varchar(255) = NULL
 AS
-UPDATE [Fornecedores] SET [Nome Fornecedor] = @Nome_Fornecedor, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @País, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [e-mail] = @e_mail, [Contato] = @Contato, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [www] = @www, [Complemento] = @Complemento WHERE [Código Fornecedor] = @Código_Fornecedor AND [Numero] = @Numero
+UPDATE [Fornecedores] SET [Nome Fornecedor] = @NomeFornecedor, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Endereço] = @Endereco, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @Pais, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [e-mail] = @Email, [Contato] = @Contato, [CGC] = @CNPJ, [Mala Direta] = @MalaDireta, [Observação] = @Observacao, [Inscrição Estadual] = @InscricaoEstadual, [www] = @www, [Plano de Contas] = @PlanoContas1, [Plano de Contas 2] = @PlanoContas2, [IBGE Cidade] = @IBGECidade, [IBGE Estado] = NULLIF(@IBGEEstado, ''), [Numero] = NULLIF(@Numero, ''), [Complemento] = @Complemento
+WHERE [Código Fornecedor] = @CodigoFornecedor
 GO
 CREATE PROCEDURE [FTP_GravaLog]
 @TipoAcao int = NULL,
