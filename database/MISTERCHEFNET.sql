@@ -2022,7 +2022,10 @@ CREATE TABLE [Contadores] (
 [Fax] varchar(20) NULL,
 [Numero] int NULL,
 [Operador] varchar(100) NULL,
-[Telefone] varchar(20) NULL
+[Telefone] varchar(20) NULL,
+[GUID] varchar(50) NULL,
+[IBGE Cidade] varchar(100) NULL,
+[IBGE Estado] int NULL
 )
 GO
 CREATE TABLE [Contas a Pagar] (
@@ -8198,81 +8201,92 @@ SELECT * FROM [Conta Corrente Assinada] WHERE (@Código_Cliente IS NULL OR [Cód
 GO
 CREATE PROCEDURE [Contadores_Carrega_Grade]
 AS
-SELECT * FROM [Contadores]
+SELECT [CRC], [NomeContador], [Estado], [DDD], [Telefone], [Cidade] FROM [Contadores] ORDER BY [NomeContador]
 GO
 CREATE PROCEDURE [Contadores_Delete_Registro]
-@CRC varchar(255) = NULL
+@CRC varchar(100) = NULL
 AS
 DELETE FROM [Contadores] WHERE [CRC] = @CRC
 GO
 CREATE PROCEDURE [Contadores_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(20) = NULL
 AS
-SELECT * FROM [Contadores]
+-- unused: @Pesquisa (the only numeric criterion is DDD)
+SELECT [CRC], [NomeContador], [Estado], [DDD], [Telefone], [Cidade] FROM [Contadores] WHERE [DDD] = @BuscaRapida ORDER BY [NomeContador]
 GO
 CREATE PROCEDURE [Contadores_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Contadores]
+SELECT [CRC], [NomeContador], [Estado], [DDD], [Telefone], [Cidade] FROM [Contadores]
+WHERE (@Pesquisa = 'CRC Contador' AND [CRC] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Nome Contador' AND [NomeContador] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'UF' AND [Estado] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Telefone' AND [Telefone] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Cidade' AND [Cidade] LIKE @BuscaRapida)
+ORDER BY [NomeContador]
 GO
 CREATE PROCEDURE [Contadores_Inserir_Registro]
-@GUID varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@CRC varchar(255) = NULL,
-@NomeContador varchar(255) = NULL,
-@CPF varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@CEP varchar(255) = NULL,
+@GUID varchar(50) = NULL,
+@Operador varchar(100) = NULL,
+@CRC varchar(100) = NULL,
+@NomeContador varchar(100) = NULL,
+@CPF varchar(20) = NULL,
+@CNPJ varchar(20) = NULL,
+@CEP varchar(10) = NULL,
 @Endereco varchar(255) = NULL,
-@Numero int = NULL,
+@Numero varchar(20) = NULL,
 @Complemento varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
 @Email varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado varchar(20) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL
 AS
-INSERT INTO [Contadores] ([Operador], [CRC], [NomeContador], [CPF], [CNPJ], [CEP], [Endereco], [Numero], [Complemento], [Bairro], [DDD], [Telefone], [Fax], [Email], [Cidade], [Estado]) VALUES (@Operador, @CRC, @NomeContador, @CPF, @CNPJ, @CEP, @Endereco, @Numero, @Complemento, @Bairro, @DDD, @Telefone, @Fax, @Email, @Cidade, @Estado)
+DECLARE @CodigoContador int
+SELECT @CodigoContador = ISNULL(MAX([COD_CONTADOR]), 0) + 1 FROM [Contadores]
+INSERT INTO [Contadores] ([COD_CONTADOR], [GUID], [Operador], [Data Atualização], [CRC], [NomeContador], [CPF], [CNPJ], [CEP], [Endereco], [Numero], [Complemento], [Bairro], [DDD], [Telefone], [Fax], [Email], [IBGE Cidade], [IBGE Estado], [Cidade], [Estado])
+VALUES (@CodigoContador, @GUID, @Operador, GETDATE(), @CRC, @NomeContador, @CPF, @CNPJ, @CEP, @Endereco, NULLIF(@Numero, ''), @Complemento, @Bairro, @DDD, @Telefone, @Fax, @Email, @IBGECidade, NULLIF(@IBGEEstado, ''), @Cidade, @Estado)
 GO
 CREATE PROCEDURE [Contadores_Seleciona_Registro]
-@Codigo varchar(255) = NULL
+@CRC varchar(100) = NULL
 AS
-SELECT * FROM [Contadores]
+SELECT * FROM [Contadores] WHERE [CRC] = @CRC
 GO
 CREATE PROCEDURE [Contadores_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Contadores]
+SELECT * FROM [Contadores] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Contadores_Update_Registro]
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@CRCOriginal varchar(255) = NULL,
-@CRC varchar(255) = NULL,
-@NomeContador varchar(255) = NULL,
-@CPF varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@CEP varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@CRCOriginal varchar(100) = NULL,
+@CRC varchar(100) = NULL,
+@NomeContador varchar(100) = NULL,
+@CPF varchar(20) = NULL,
+@CNPJ varchar(20) = NULL,
+@CEP varchar(10) = NULL,
 @Endereco varchar(255) = NULL,
-@Numero int = NULL,
+@Numero varchar(20) = NULL,
 @Complemento varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
 @Email varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado varchar(20) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL
 AS
-UPDATE [Contadores] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [CRC] = @CRC, [NomeContador] = @NomeContador, [CPF] = @CPF, [CNPJ] = @CNPJ, [CEP] = @CEP, [Endereco] = @Endereco, [Complemento] = @Complemento, [Bairro] = @Bairro, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [Cidade] = @Cidade, [Estado] = @Estado WHERE [Numero] = @Numero
+UPDATE [Contadores] SET [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [CRC] = @CRC, [NomeContador] = @NomeContador, [CPF] = @CPF, [CNPJ] = @CNPJ, [CEP] = @CEP, [Endereco] = @Endereco, [Numero] = NULLIF(@Numero, ''), [Complemento] = @Complemento, [Bairro] = @Bairro, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [IBGE Cidade] = @IBGECidade, [IBGE Estado] = NULLIF(@IBGEEstado, ''), [Cidade] = @Cidade, [Estado] = @Estado
+WHERE [CRC] = @CRCOriginal
 GO
 CREATE PROCEDURE [Contas_Fechadas_Update]
 @Nº_Cupom int = NULL,
