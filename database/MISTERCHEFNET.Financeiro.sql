@@ -42,3 +42,21 @@ CREATE PROCEDURE [Seleciona_Agencia_Conta]
 AS
 SELECT [Agencia], [Conta Corrente], [Nome Agencia] FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
+CREATE PROCEDURE [Plano_Contas2_Inserir_Registro]
+@NomePlano1 varchar(100) = NULL,
+@GUID varchar(50) = NULL,
+@NomeConta varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@NumeroPlano int = NULL,
+@PercentualEsperado decimal(18,4) = NULL,
+@Vinculado bit = 0
+AS
+-- @Vinculado 1: the account of plan 2 is linked under the plan 1 account named @NomePlano1
+DECLARE @CodigoConta int
+DECLARE @CodigoPlano1 int
+SELECT @CodigoConta = ISNULL(MAX([Código Conta]), 0) + 1 FROM [Plano de Contas]
+IF @Vinculado = 1
+SELECT @CodigoPlano1 = MIN([Código Conta]) FROM [Plano de Contas] WHERE [Nome Conta] = @NomePlano1 AND [Número Plano] = 1
+INSERT INTO [Plano de Contas] ([Código Conta], [GUID], [Nome Conta], [Operador], [Data Atualização], [Número Plano], [Percentual Esperado], [Plano 1])
+VALUES (@CodigoConta, @GUID, @NomeConta, @Operador, GETDATE(), @NumeroPlano, @PercentualEsperado, @CodigoPlano1)
+GO

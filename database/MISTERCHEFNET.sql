@@ -5012,7 +5012,8 @@ CREATE TABLE [Plano de Contas] (
 [Percentual Esperado] decimal(18,4) NULL,
 [Operador] varchar(100) NULL,
 [Tp] varchar(100) NULL,
-[Data Atualização] datetime NULL
+[Data Atualização] datetime NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Poduto Marketing] (
@@ -12111,54 +12112,65 @@ SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Plano_Contas_Carrega_Grade]
 AS
-SELECT * FROM [Plano de Contas]
+SELECT [Código Conta], [Nome Conta], [Número Plano], [Percentual Esperado], [Grupo DRE], [Plano 1], [Operador] FROM [Plano de Contas] ORDER BY [Número Plano], [Nome Conta]
 GO
 CREATE PROCEDURE [Plano_Contas_Delete_Registro]
+@CodigoConta int = NULL
 AS
-DELETE FROM [Plano de Contas]
+DELETE FROM [Plano de Contas] WHERE [Código Conta] = @CodigoConta
 GO
 CREATE PROCEDURE [Plano_Contas_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Plano de Contas]
+SELECT [Código Conta], [Nome Conta], [Número Plano], [Percentual Esperado], [Grupo DRE], [Plano 1], [Operador] FROM [Plano de Contas]
+WHERE (@Pesquisa = 'Código' AND [Código Conta] = @BuscaRapida) OR (@Pesquisa = 'Número do Plano' AND [Número Plano] = @BuscaRapida)
+ORDER BY [Número Plano], [Nome Conta]
 GO
 CREATE PROCEDURE [Plano_Contas_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Plano de Contas]
+SELECT [Código Conta], [Nome Conta], [Número Plano], [Percentual Esperado], [Grupo DRE], [Plano 1], [Operador] FROM [Plano de Contas]
+WHERE (@Pesquisa = 'Nome do Plano' AND [Nome Conta] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Grupo no DRE' AND [Grupo DRE] LIKE @BuscaRapida)
+ORDER BY [Número Plano], [Nome Conta]
 GO
 CREATE PROCEDURE [Plano_Contas_Inserir_Registro]
-@GUID varchar(255) = NULL,
-@Nome varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@p4 decimal(18,4) = NULL,
-@Esperado decimal(18,4) = NULL,
-@Grupo_DRE varchar(255) = NULL
+@GUID varchar(50) = NULL,
+@NomeConta varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@NumeroPlano int = NULL,
+@PercentualEsperado decimal(18,4) = NULL,
+@GrupoDRE varchar(100) = NULL
 AS
-INSERT INTO [Plano de Contas] ([Nome], [Operador], [Grupo DRE]) VALUES (@Nome, @Operador, @Grupo_DRE)
+DECLARE @CodigoConta int
+SELECT @CodigoConta = ISNULL(MAX([Código Conta]), 0) + 1 FROM [Plano de Contas]
+INSERT INTO [Plano de Contas] ([Código Conta], [GUID], [Nome Conta], [Operador], [Data Atualização], [Número Plano], [Percentual Esperado], [Grupo DRE])
+VALUES (@CodigoConta, @GUID, @NomeConta, @Operador, GETDATE(), @NumeroPlano, @PercentualEsperado, @GrupoDRE)
 GO
 CREATE PROCEDURE [Plano_Contas_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL
+@CodigoConta int = NULL
 AS
-SELECT * FROM [Plano de Contas]
+SELECT * FROM [Plano de Contas] WHERE [Código Conta] = @CodigoConta
 GO
 CREATE PROCEDURE [Plano_Contas_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Plano de Contas]
+SELECT * FROM [Plano de Contas] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Plano_Contas_Update_Registro]
-@Nome varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@txt1ou2 varchar(255) = NULL,
-@Código_Conta int = NULL,
-@Esperado decimal(18,4) = NULL,
-@Grupo_DRE varchar(255) = NULL
+@NomeConta varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NumeroPlano int = NULL,
+@CodigoConta int = NULL,
+@PercentualEsperado decimal(18,4) = NULL,
+@GrupoDRE varchar(100) = NULL
 AS
-UPDATE [Plano de Contas] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Grupo DRE] = @Grupo_DRE WHERE [Código Conta] = @Código_Conta
+UPDATE [Plano de Contas] SET [Nome Conta] = @NomeConta, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Número Plano] = @NumeroPlano, [Percentual Esperado] = @PercentualEsperado, [Grupo DRE] = @GrupoDRE
+WHERE [Código Conta] = @CodigoConta
 GO
 CREATE PROCEDURE [Poduto_Marketing_Delete]
 @Codigo float = NULL,
