@@ -3668,7 +3668,7 @@ CREATE TABLE [Lojas] (
 [propria] bit NULL DEFAULT 0,
 [IBGE Estado] decimal(18,4) NULL,
 [usa_fli] bit NULL DEFAULT 0,
-[CRC_Contador] int NULL,
+[CRC_Contador] varchar(100) NULL,
 [ID_MODELOLOJA] varchar(50) NULL,
 [Central] bit NULL DEFAULT 0,
 [Ultimo Envio] datetime NULL,
@@ -10874,72 +10874,91 @@ INSERT INTO [Livros Fiscais] ([Nº Serie ECF], [EmitirLeituraMensal], [Loja], [N
 GO
 CREATE PROCEDURE [Lojas_Carrega_Grade]
 AS
-SELECT * FROM [Lojas]
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja], [DDD], [Telefone], [Estado], [Cidade] FROM [Lojas] ORDER BY [Código Loja]
 GO
 CREATE PROCEDURE [Lojas_Delete_Registro]
+@CodigoLoja int = NULL
 AS
-DELETE FROM [Lojas]
+DELETE FROM [Lojas] WHERE [Código Loja] = @CodigoLoja
 GO
 CREATE PROCEDURE [Lojas_Filtra_Grade_Codigo]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Lojas]
+-- unused: @Pesquisa (the only numeric criterion is Código Loja)
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja], [DDD], [Telefone], [Estado], [Cidade] FROM [Lojas] WHERE [Código Loja] = @BuscaRapida
 GO
 CREATE PROCEDURE [Lojas_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(20) = NULL
 AS
-SELECT * FROM [Lojas]
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja], [DDD], [Telefone], [Estado], [Cidade] FROM [Lojas]
+WHERE (@Pesquisa = 'DDD' AND [DDD] = @BuscaRapida) OR (@Pesquisa = 'Telefone' AND [Telefone] = @BuscaRapida)
+ORDER BY [Código Loja]
 GO
 CREATE PROCEDURE [Lojas_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Lojas]
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja], [DDD], [Telefone], [Estado], [Cidade] FROM [Lojas]
+WHERE (@Pesquisa = 'Nome Loja' AND [NOME LOJA] LIKE @BuscaRapida) OR (@Pesquisa = 'UF' AND [Estado] LIKE @BuscaRapida) OR (@Pesquisa = 'Cidade' AND [Cidade] LIKE @BuscaRapida)
+ORDER BY [Código Loja]
 GO
 CREATE PROCEDURE [Lojas_Inserir_Registro_01_24]
-@Loja int = NULL,
-@NOME_LOJA varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Taxa_Franquia varchar(255) = NULL,
-@Taxa_Propaganda varchar(255) = NULL,
-@Endereço varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@CEP varchar(255) = NULL,
-@DDI varchar(255) = NULL,
-@País varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@IM varchar(255) = NULL,
-@Contato varchar(255) = NULL,
-@E_mail varchar(255) = NULL,
-@Observação varchar(255) = NULL,
-@Webservice varchar(255) = NULL,
+@CodigoLoja int = NULL,
+@NomeLoja varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@TaxaFranquia varchar(100) = NULL,
+@TaxaPropaganda varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@DDI varchar(100) = NULL,
+@Pais varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@CNPJ varchar(20) = NULL,
+@InscricaoEstadual varchar(20) = NULL,
+@InscricaoMunicipal varchar(20) = NULL,
+@Contato varchar(100) = NULL,
+@Email varchar(255) = NULL,
+@Observacao varchar(255) = NULL,
+@EnderecoWebservice varchar(255) = NULL,
 @Numero int = NULL,
 @Complemento varchar(255) = NULL,
-@Razão_Social varchar(255) = NULL,
-@Ambiente varchar(255) = NULL,
-@Metragem varchar(255) = NULL,
-@Data_Abertura datetime = NULL,
-@Vencimento_Contrato varchar(255) = NULL,
-@Cidade2 decimal(18,4) = NULL,
-@Estado2 decimal(18,4) = NULL,
-@SelectedIndex decimal(18,4) = NULL,
-@usa_fli bit = NULL,
-@MODELO varchar(255) = NULL,
-@AREA varchar(255) = NULL,
-@Contabilista varchar(255) = NULL,
-@Num_NFe_Atual varchar(255) = NULL,
-@NFe_Num_Atual_NF varchar(255) = NULL,
-@x01cbNFe_Certificado varchar(255) = NULL
+@RazaoSocial varchar(100) = NULL,
+@Ambiente varchar(100) = NULL,
+@Metragem varchar(100) = NULL,
+@DataAbertura datetime = NULL,
+@VencimentoContrato varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado decimal(18,4) = NULL,
+@CRT varchar(100) = NULL,
+@UsaFLI bit = NULL,
+@ModeloLoja varchar(50) = NULL,
+@CodigoArea int = NULL,
+@CRCContador varchar(100) = NULL,
+@NFeSerie varchar(50) = NULL,
+@NFeNumeroAtual varchar(100) = NULL,
+@NFeCertificado varchar(100) = NULL,
+@AliquotaSN varchar(100) = NULL,
+@CNAE varchar(100) = NULL,
+@ReceberEmail varchar(255) = NULL,
+@NomeAgenciaBancaria varchar(100) = NULL,
+@CodigoBanco int = NULL,
+@AgenciaBancaria varchar(100) = NULL,
+@DigitoAgencia varchar(100) = NULL,
+@ContaCorrente varchar(100) = NULL,
+@DigitoContaCorrente varchar(100) = NULL,
+@NomeProprietarioContaCorrente varchar(100) = NULL,
+@DocIdentificacaoProprietarioConta varchar(100) = NULL,
+@Central bit = NULL
 AS
-INSERT INTO [Lojas] ([Loja], [NOME LOJA], [Operador], [Taxa Franquia], [Taxa Propaganda], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [CNPJ], [Contato], [E-mail], [Observação], [Numero], [Complemento], [Razão Social], [Ambiente], [Metragem], [Data Abertura], [Vencimento Contrato], [usa_fli], [MODELO], [AREA], [Num_NFe_Atual]) VALUES (@Loja, @NOME_LOJA, @Operador, @Taxa_Franquia, @Taxa_Propaganda, @Endereço, @Bairro, @Cidade, @Estado, @CEP, @DDI, @País, @DDD, @Telefone, @Fax, @CNPJ, @Contato, @E_mail, @Observação, @Numero, @Complemento, @Razão_Social, @Ambiente, @Metragem, @Data_Abertura, @Vencimento_Contrato, @usa_fli, @MODELO, @AREA, @Num_NFe_Atual)
+INSERT INTO [Lojas] ([Loja], [Data Atualização], [Código Loja], [NOME LOJA], [Operador], [Taxa Franquia], [Taxa Propaganda], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [CNPJ], [Inscrição Estadual], [InscricaoMunicipal], [Contato], [E-mail], [Observação], [Endereco de Webservice], [Número], [Complemento], [Razão Social], [Ambiente], [Metragem], [Data Abertura], [Vencimento Contrato], [IBGE Cidade], [IBGE Estado], [CRT], [usa_fli], [ID_MODELOLOJA], [CODIGO_AREA], [CRC_Contador], [SERIE], [Num_NFe_Atual], [NOMECERTIFICADO], [AliquotaSN], [CNAE], [ReceberEmail], [NomeAgenciaBancaria], [CodigoBanco], [AgenciaBancaria], [DigitoAgencia], [ContaCorrente], [DigitoContaCorrente], [NomeProprietarioContaCorrente], [DocIdentificacaoProprietarioConta], [Central])
+VALUES (@CodigoLoja, GETDATE(), @CodigoLoja, @NomeLoja, @Operador, @TaxaFranquia, @TaxaPropaganda, @Endereco, @Bairro, @Cidade, @Estado, @CEP, @DDI, @Pais, @DDD, @Telefone, @Fax, @CNPJ, @InscricaoEstadual, @InscricaoMunicipal, @Contato, @Email, @Observacao, @EnderecoWebservice, @Numero, @Complemento, @RazaoSocial, @Ambiente, @Metragem, @DataAbertura, @VencimentoContrato, @IBGECidade, @IBGEEstado, @CRT, @UsaFLI, @ModeloLoja, @CodigoArea, @CRCContador, @NFeSerie, @NFeNumeroAtual, @NFeCertificado, @AliquotaSN, @CNAE, @ReceberEmail, @NomeAgenciaBancaria, @CodigoBanco, @AgenciaBancaria, @DigitoAgencia, @ContaCorrente, @DigitoContaCorrente, @NomeProprietarioContaCorrente, @DocIdentificacaoProprietarioConta, @Central)
 GO
 CREATE PROCEDURE [LOJAS_Listar]
 @Código_Loja int = NULL
@@ -10947,63 +10966,81 @@ AS
 SELECT * FROM [Lojas] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [Lojas_Seleciona_Ambiente]
-@p1 decimal(18,4) = NULL
+@CodigoLoja int = 0
 AS
-SELECT * FROM [Lojas]
+-- @CodigoLoja 0: the environments of every store
+SELECT DISTINCT [Ambiente] FROM [Lojas] WHERE [Ambiente] IS NOT NULL AND (ISNULL(@CodigoLoja, 0) = 0 OR [Código Loja] = @CodigoLoja) ORDER BY [Ambiente]
 GO
 CREATE PROCEDURE [Lojas_Seleciona_Registro]
-@Loja int = NULL
+@CodigoLoja int = NULL
 AS
-SELECT * FROM [Lojas] WHERE (@Loja IS NULL OR [Código Loja] = @Loja)
+SELECT * FROM [Lojas] WHERE [Código Loja] = @CodigoLoja
 GO
 CREATE PROCEDURE [Lojas_Update_Registro_01_24]
-@Loja int = NULL,
-@NOME_LOJA varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Taxa_Franquia varchar(255) = NULL,
-@Taxa_Propaganda varchar(255) = NULL,
-@Endereço varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@CEP varchar(255) = NULL,
-@DDI varchar(255) = NULL,
-@País varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@IM varchar(255) = NULL,
-@Contato varchar(255) = NULL,
-@E_mail varchar(255) = NULL,
-@Observação varchar(255) = NULL,
-@Webservice varchar(255) = NULL,
+@CodigoLoja int = NULL,
+@NomeLoja varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@TaxaFranquia varchar(100) = NULL,
+@TaxaPropaganda varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@DDI varchar(100) = NULL,
+@Pais varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@CNPJ varchar(20) = NULL,
+@InscricaoEstadual varchar(20) = NULL,
+@InscricaoMunicipal varchar(20) = NULL,
+@Contato varchar(100) = NULL,
+@Email varchar(255) = NULL,
+@Observacao varchar(255) = NULL,
+@EnderecoWebservice varchar(255) = NULL,
 @Numero int = NULL,
 @Complemento varchar(255) = NULL,
-@Razão_Social varchar(255) = NULL,
-@Ambiente varchar(255) = NULL,
-@Metragem varchar(255) = NULL,
-@Data_Abertura datetime = NULL,
-@Vencimento_Contrato varchar(255) = NULL,
-@Cidade2 decimal(18,4) = NULL,
-@Estado2 decimal(18,4) = NULL,
-@SelectedIndex decimal(18,4) = NULL,
-@usa_fli bit = NULL,
-@MODELO varchar(255) = NULL,
-@AREA varchar(255) = NULL,
-@Contabilista varchar(255) = NULL,
-@Num_NFe_Atual varchar(255) = NULL,
-@NFe_Num_Atual_NF varchar(255) = NULL,
-@NFe_Certificado varchar(255) = NULL
+@RazaoSocial varchar(100) = NULL,
+@Ambiente varchar(100) = NULL,
+@Metragem varchar(100) = NULL,
+@DataAbertura datetime = NULL,
+@VencimentoContrato varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado decimal(18,4) = NULL,
+@CRT varchar(100) = NULL,
+@UsaFLI bit = NULL,
+@ModeloLoja varchar(50) = NULL,
+@CodigoArea int = NULL,
+@CRCContador varchar(100) = NULL,
+@NFeSerie varchar(50) = NULL,
+@NFeNumeroAtual varchar(100) = NULL,
+@NFeCertificado varchar(100) = NULL,
+@AliquotaSN varchar(100) = NULL,
+@CNAE varchar(100) = NULL,
+@AtualizaNumeroNFe bit = NULL,
+@ReceberEmail varchar(255) = NULL,
+@NomeAgenciaBancaria varchar(100) = NULL,
+@CodigoBanco int = NULL,
+@AgenciaBancaria varchar(100) = NULL,
+@DigitoAgencia varchar(100) = NULL,
+@ContaCorrente varchar(100) = NULL,
+@DigitoContaCorrente varchar(100) = NULL,
+@NomeProprietarioContaCorrente varchar(100) = NULL,
+@DocIdentificacaoProprietarioConta varchar(100) = NULL,
+@Central bit = NULL
 AS
-UPDATE [Lojas] SET [NOME LOJA] = @NOME_LOJA, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Taxa Franquia] = @Taxa_Franquia, [Taxa Propaganda] = @Taxa_Propaganda, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @País, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [CNPJ] = @CNPJ, [Contato] = @Contato, [E-mail] = @E_mail, [Observação] = @Observação, [Complemento] = @Complemento, [Razão Social] = @Razão_Social, [Ambiente] = @Ambiente, [Metragem] = @Metragem, [Data Abertura] = @Data_Abertura, [Vencimento Contrato] = @Vencimento_Contrato, [usa_fli] = @usa_fli, [MODELO] = @MODELO, [AREA] = @AREA, [Num_NFe_Atual] = @Num_NFe_Atual WHERE [Loja] = @Loja AND [Numero] = @Numero
+-- @AtualizaNumeroNFe 1: the NF-e number was edited and is written too
+UPDATE [Lojas] SET [NOME LOJA] = @NomeLoja, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Taxa Franquia] = @TaxaFranquia, [Taxa Propaganda] = @TaxaPropaganda, [Endereço] = @Endereco, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @Pais, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [CNPJ] = @CNPJ, [Inscrição Estadual] = @InscricaoEstadual, [InscricaoMunicipal] = @InscricaoMunicipal, [Contato] = @Contato, [E-mail] = @Email, [Observação] = @Observacao, [Endereco de Webservice] = @EnderecoWebservice, [Número] = @Numero, [Complemento] = @Complemento, [Razão Social] = @RazaoSocial, [Ambiente] = @Ambiente, [Metragem] = @Metragem, [Data Abertura] = @DataAbertura, [Vencimento Contrato] = @VencimentoContrato, [IBGE Cidade] = @IBGECidade, [IBGE Estado] = @IBGEEstado, [CRT] = @CRT, [usa_fli] = @UsaFLI, [ID_MODELOLOJA] = @ModeloLoja, [CODIGO_AREA] = @CodigoArea, [CRC_Contador] = @CRCContador, [SERIE] = @NFeSerie, [NOMECERTIFICADO] = @NFeCertificado, [AliquotaSN] = @AliquotaSN, [CNAE] = @CNAE, [ReceberEmail] = @ReceberEmail, [NomeAgenciaBancaria] = @NomeAgenciaBancaria, [CodigoBanco] = @CodigoBanco, [AgenciaBancaria] = @AgenciaBancaria, [DigitoAgencia] = @DigitoAgencia, [ContaCorrente] = @ContaCorrente, [DigitoContaCorrente] = @DigitoContaCorrente, [NomeProprietarioContaCorrente] = @NomeProprietarioContaCorrente, [DocIdentificacaoProprietarioConta] = @DocIdentificacaoProprietarioConta, [Central] = @Central
+WHERE [Código Loja] = @CodigoLoja
+IF @AtualizaNumeroNFe = 1
+UPDATE [Lojas] SET [Num_NFe_Atual] = @NFeNumeroAtual WHERE [Código Loja] = @CodigoLoja
 GO
 CREATE PROCEDURE [Lojas_Verifica_Codigo_Existente]
-@Loja int = NULL
+@CodigoLoja int = NULL
 AS
-SELECT * FROM [Lojas] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Loja] FROM [Lojas] WHERE [Código Loja] = @CodigoLoja
 GO
 CREATE PROCEDURE [LojasSelecionaRelatorios]
 AS
