@@ -6718,11 +6718,16 @@ AS
 SELECT * FROM [Clientes]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Grade]
-@LojaPesquisa decimal(18,4) = NULL,
-@Operador varchar(255) = NULL,
-@x01ListaLojas varchar(255) = NULL
+@LojaPesquisa int = 0,
+@CodigoOperador int = NULL,
+@ListaLojas varchar(255) = NULL
 AS
-SELECT * FROM [Clientes]
+-- @LojaPesquisa 0: the clients of the stores listed in @ListaLojas (the operator's stores; '' every store)
+-- unused: @CodigoOperador (the operator's stores come in @ListaLojas)
+SELECT [Código Cliente], [Nome Cliente], [DDD], [Telefone], [Estado], [Cidade], [Loja], [Endereço], [Bairro], [CPF], [CNPJ] FROM [Clientes]
+WHERE (( ISNULL(@LojaPesquisa, 0) = 0 AND (ISNULL(@ListaLojas, '') = '' OR CHARINDEX(',' + CAST([Loja] AS varchar(20)) + ',', ',' + @ListaLojas + ',') > 0))
+  OR [Loja] = @LojaPesquisa)
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Tipo]
 @Loja int = NULL
@@ -6757,28 +6762,64 @@ AS
 SELECT * FROM [Clientes] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente)
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Codigo]
-@Código_Cliente int = NULL,
-@Cliente varchar(255) = NULL,
-@Loja int = NULL,
-@ConfigLoja decimal(18,4) = NULL,
-@Operador varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@CodigoCliente int = NULL,
+@LojaPesquisa int = 0,
+@CodigoOperador int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @LojaPesquisa 0: every store
+-- unused: @Pesquisa (the only numeric criterion is Código Cliente), @CodigoOperador (the store is chosen in @LojaPesquisa)
+SELECT [Código Cliente], [Nome Cliente], [DDD], [Telefone], [Estado], [Cidade], [Loja], [Endereço], [Bairro], [CPF], [CNPJ] FROM [Clientes]
+WHERE [Código Cliente] = @CodigoCliente AND (ISNULL(@LojaPesquisa, 0) = 0 OR [Loja] = @LojaPesquisa)
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Data]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL,
-@LojaPesquisa decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@Data datetime = NULL,
+@LojaPesquisa int = 0,
+@CodigoOperador int = NULL
 AS
-SELECT * FROM [Clientes]
+-- @LojaPesquisa 0: every store
+-- unused: @CodigoOperador (the store is chosen in @LojaPesquisa)
+SELECT [Código Cliente], [Nome Cliente], [DDD], [Telefone], [Estado], [Cidade], [Loja], [Endereço], [Bairro], [CPF], [CNPJ] FROM [Clientes]
+WHERE (ISNULL(@LojaPesquisa, 0) = 0 OR [Loja] = @LojaPesquisa)
+AND ((@Pesquisa = 'Data Atualização' AND [Data Atualização] >= @Data AND [Data Atualização] < DATEADD(day, 1, @Data))
+  OR (@Pesquisa = 'Data Nascimento' AND MONTH([Data Nascimento]) = MONTH(@Data) AND DAY([Data Nascimento]) = DAY(@Data)))
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
-@LojaPesquisa decimal(18,4) = NULL,
-@Operador varchar(255) = NULL
+@LojaPesquisa int = 0,
+@CodigoOperador int = NULL
 AS
-SELECT * FROM [Clientes]
+-- @LojaPesquisa 0: every store
+-- unused: @CodigoOperador (the store is chosen in @LojaPesquisa)
+SELECT [Código Cliente], [Nome Cliente], [DDD], [Telefone], [Estado], [Cidade], [Loja], [Endereço], [Bairro], [CPF], [CNPJ] FROM [Clientes]
+WHERE (ISNULL(@LojaPesquisa, 0) = 0 OR [Loja] = @LojaPesquisa)
+AND CASE @Pesquisa
+  WHEN 'Bairro' THEN [Bairro]
+  WHEN 'Cartão de Crédito' THEN [Cartão de Crédito]
+  WHEN 'CEP' THEN [CEP]
+  WHEN 'Cidade' THEN [Cidade]
+  WHEN 'CPF' THEN [CPF]
+  WHEN 'CNPJ' THEN [CNPJ]
+  WHEN 'DDD' THEN [DDD]
+  WHEN 'E-mail' THEN [e-mail]
+  WHEN 'Endereço' THEN [Endereço]
+  WHEN 'Estado' THEN [Estado]
+  WHEN 'Fax' THEN [Fax]
+  WHEN 'Inscrição Estadual' THEN [Inscrição Estadual]
+  WHEN 'Nº Cartão' THEN [Nº Cartão]
+  WHEN 'Nome Cliente' THEN [Nome Cliente]
+  WHEN 'Observação' THEN [Observação]
+  WHEN 'Operador' THEN [Operador]
+  WHEN 'RG' THEN [RG]
+  WHEN 'Telefone' THEN [Telefone]
+  WHEN 'Tipo' THEN CAST([Tipo] AS varchar(20))
+  WHEN 'Código Externo' THEN CAST([Código Externo] AS varchar(20))
+END LIKE @BuscaRapida
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Inserir_Registro]
 @Nome_Cliente_1 varchar(255) = NULL,
@@ -6934,10 +6975,10 @@ AS
 SELECT * FROM [Clientes] WHERE (@CodigoLoja IS NULL OR [Código Loja] = @CodigoLoja)
 GO
 CREATE PROCEDURE [Clientes_Seleciona_Registro]
-@Codigo int = NULL,
+@CodigoCliente int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Clientes] WHERE [Código Cliente] = @CodigoCliente AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Clientes_Seleciona_Registro_GUID]
 @Gid varchar(255) = NULL,
@@ -14256,4 +14297,7 @@ INSERT INTO [Funcionarios Cadastro Telas] ([TELA], [MODULO]) VALUES
 ('VISUALIZA RESUMO DE MOVIMENTO', 'RETAGUARDA')
 GO
 INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Tela], [Modulo], [Loja], [Incluir], [Gravar], [Excluir], [Visualizar]) SELECT 1, [TELA], [MODULO], 1, 1, 1, 1, 1 FROM [Funcionarios Cadastro Telas]
+GO
+-- the stores operator 1 works in (the client register lists the clients of these stores)
+INSERT INTO [loja_usuario] ([usuario], [Loja]) VALUES (1, 1)
 GO
