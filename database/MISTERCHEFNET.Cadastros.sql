@@ -1,3 +1,34 @@
+CREATE TABLE [NCM] (
+[NCM] varchar(10) NOT NULL,
+[DESCRICAO] varchar(500) NULL,
+CONSTRAINT [PK_NCM] PRIMARY KEY ([NCM])
+)
+GO
+CREATE TABLE [NaturezaReceita] (
+[CodigoNatureza] int NOT NULL,
+[DESCRICAO] varchar(500) NULL,
+[CstPisCofins] varchar(10) NULL,
+[TabelaSpedContribuicoes] varchar(20) NULL
+)
+GO
+CREATE TABLE [CodServicoAbrasf] (
+[Codigo] varchar(10) NOT NULL,
+[DESCRICAO] varchar(500) NULL,
+CONSTRAINT [PK_CodServicoAbrasf] PRIMARY KEY ([Codigo])
+)
+GO
+CREATE TABLE [IndicadorExigibilidadeISS] (
+[Codigo] int NOT NULL,
+[DESCRICAO] varchar(100) NULL,
+CONSTRAINT [PK_IndicadorExigibilidadeISS] PRIMARY KEY ([Codigo])
+)
+GO
+CREATE TABLE [NaturezaOperacaoISSQN] (
+[Codigo] int NOT NULL,
+[DESCRICAO] varchar(100) NULL,
+CONSTRAINT [PK_NaturezaOperacaoISSQN] PRIMARY KEY ([Codigo])
+)
+GO
 CREATE TABLE [Estoque Terminais] (
 [Contador] int IDENTITY(1,1) NOT NULL,
 [Loja] int NOT NULL,

@@ -2254,19 +2254,27 @@ CREATE TABLE [CST] (
 )
 GO
 CREATE TABLE [CST COFINS] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código CST] varchar(10) NULL,
+[Nome CST] varchar(255) NULL
 )
 GO
 CREATE TABLE [CST COFINS ENTRADA] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código CST] varchar(10) NULL,
+[Nome CST] varchar(255) NULL
 )
 GO
 CREATE TABLE [CST PIS] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código CST] varchar(10) NULL,
+[Nome CST] varchar(255) NULL
 )
 GO
 CREATE TABLE [CST PIS ENTRADA] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código CST] varchar(10) NULL,
+[Nome CST] varchar(255) NULL
 )
 GO
 CREATE TABLE [DAV_EMITIDOS] (
@@ -12654,54 +12662,65 @@ AS
 SELECT * FROM [ProdutoHappyHour]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('5', '6', '7') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP_ENTRADA]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('1', '2', '3') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP_ENTRADA_MERC]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT(REPLACE([Código CFOP], '.', ''), 2) IN ('11', '21', '31') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CodServicoAbrasf]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Codigo], [DESCRICAO] FROM [CodServicoAbrasf] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST]
-@p1 decimal(18,4) = NULL,
-@p2 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@CSOSN bit = 0
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @CSOSN 1: the CSOSN codes, 0: the CST codes
+SELECT [Código CST], [Nome CST] FROM [CST]
+WHERE ISNULL([CSOSN_Entrada], 0) = @CSOSN AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo)
+ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_COFINS_ENTRADA]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CST], [Nome CST] FROM [CST COFINS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_CONFIS]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CST], [Nome CST] FROM [CST COFINS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CST], [Nome CST] FROM [CST PIS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS_COFINS_NFE]
 AS
 SELECT * FROM [Produto]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS_ENTRADA]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CST], [Nome CST] FROM [CST PIS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Estoque_Auxiliar]
 @Produto varchar(255) = NULL,
@@ -12718,12 +12737,13 @@ GO
 CREATE PROCEDURE [Produtos_Carrega_Grupos]
 @Loja int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT DISTINCT [Grupo] FROM [Grupo Subgrupo] WHERE [Loja] = @Loja AND [Grupo] IS NOT NULL ORDER BY [Grupo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_IndicadorExigibilidadeISS]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Codigo], [DESCRICAO] FROM [IndicadorExigibilidadeISS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Lojas]
 @QuantidadeLojasLicenca int = NULL,
@@ -12737,25 +12757,31 @@ OR (ISNULL(@Multilojas, 0) = 0 AND L.[Código Loja] IN (SELECT F.[Loja] FROM [Fu
 ORDER BY L.[Código Loja]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NaturezaOperacaoISSQN]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Codigo], [DESCRICAO] FROM [NaturezaOperacaoISSQN] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NaturezaReceita]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [CodigoNatureza], [DESCRICAO], [CstPisCofins], [TabelaSpedContribuicoes] FROM [NaturezaReceita] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [CodigoNatureza] = @Codigo) ORDER BY [CodigoNatureza]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NCM]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [NCM], [DESCRICAO] FROM [NCM] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [NCM] = @Codigo) ORDER BY [NCM]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Subgrupos]
 @Loja int = NULL,
-@p2 varchar(255) = NULL
+@Grupo varchar(100) = ''
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Grupo '': the subgroups of every group
+SELECT [Descrição] AS [Subgrupo], [Grupo], [Código] FROM [Grupo Subgrupo]
+WHERE [Loja] = @Loja AND (ISNULL(@Grupo, '') = '' OR [Grupo] = @Grupo)
+ORDER BY [Descrição]
 GO
 CREATE PROCEDURE [Produtos_Delete_Registro]
 @Código_Produto float = NULL
