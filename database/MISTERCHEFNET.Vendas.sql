@@ -191,3 +191,46 @@ FROM [Caixa Local]
 WHERE ISNULL([sangria], 0) = 0
 HAVING COUNT(*) > 0
 GO
+CREATE PROCEDURE [CaixasemUso_Insert]
+@NomeCaixa varchar(100) = NULL,
+@NumeroCaixa int = NULL,
+@DataCaixa datetime = NULL,
+@Loja int = NULL
+AS
+INSERT INTO [Caixas em Uso] ([Nome Caixa], [Numero Caixa], [Data Caixa], [Loja], [Em Processo]) VALUES (@NomeCaixa, @NumeroCaixa, @DataCaixa, @Loja, 0)
+GO
+CREATE PROCEDURE [CaixasemUso_Delete]
+@NomeCaixa varchar(100) = NULL
+AS
+DELETE FROM [Caixas em Uso] WHERE [Nome Caixa] = @NomeCaixa
+GO
+CREATE PROCEDURE [CaixasemUso_Update]
+@NumeroCaixa int = NULL,
+@EmProcesso bit = NULL
+AS
+UPDATE [Caixas em Uso] SET [Em Processo] = @EmProcesso WHERE [Numero Caixa] = @NumeroCaixa
+GO
+CREATE PROCEDURE [Status_Mesa_Insert]
+@Mesa int = NULL,
+@Terminal int = NULL
+AS
+INSERT INTO [StatusMesa] ([Mesa], [Terminal]) VALUES (@Mesa, @Terminal)
+GO
+CREATE PROCEDURE [Status_Mesa_Delete]
+@Mesa int = NULL,
+@Terminal int = NULL
+AS
+DELETE FROM [StatusMesa] WHERE [Mesa] = @Mesa AND [Terminal] = @Terminal
+GO
+CREATE PROCEDURE [Status_Entrega_Insert]
+@Pedido int = NULL,
+@Terminal int = NULL
+AS
+INSERT INTO [StatusEntrega] ([Pedido], [Terminal]) VALUES (@Pedido, @Terminal)
+GO
+CREATE PROCEDURE [Status_Entrega_Delete]
+@Pedido int = NULL,
+@Terminal int = NULL
+AS
+DELETE FROM [StatusEntrega] WHERE [Pedido] = @Pedido AND [Terminal] = @Terminal
+GO

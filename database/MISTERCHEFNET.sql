@@ -514,7 +514,8 @@ CREATE TABLE [Caixas em Uso] (
 [TICKET] bit NULL DEFAULT 0,
 [Total] decimal(18,4) NULL,
 [DataProblema] datetime NULL,
-[QuantidadePendente] decimal(18,4) NULL
+[QuantidadePendente] decimal(18,4) NULL,
+[Loja] int NULL
 )
 GO
 CREATE TABLE [Cartões Bloqueados] (
@@ -5655,11 +5656,14 @@ CREATE TABLE [Status Impressão] (
 )
 GO
 CREATE TABLE [StatusEntrega] (
-[Cliente] varchar(100) NULL
+[Cliente] varchar(100) NULL,
+[Pedido] int NULL,
+[Terminal] int NULL
 )
 GO
 CREATE TABLE [StatusMesa] (
-[Terminal] int NULL
+[Terminal] int NULL,
+[Mesa] int NULL
 )
 GO
 CREATE TABLE [Subgrupos Desconto] (
@@ -6552,9 +6556,8 @@ AS
 INSERT INTO [Caixa XML Enviado] ([Weekly], [Loja]) VALUES (@Weekly, @Loja)
 GO
 CREATE PROCEDURE [CaixasemUso_Select]
-@p1 varchar(255) = NULL
 AS
-SELECT * FROM [Caixas em Uso]
+SELECT [Nome Caixa], [Numero Caixa], [Data Caixa], [Em Processo], [Loja] FROM [Caixas em Uso] ORDER BY [Numero Caixa]
 GO
 CREATE PROCEDURE [Carrega_CFOP]
 @p1 decimal(18,4) = NULL
