@@ -93,3 +93,24 @@ CREATE PROCEDURE [Unidades_Update]
 AS
 UPDATE [Unidades] SET [descricao] = @Descricao WHERE [id] = @Codigo
 GO
+CREATE PROCEDURE [Bloqueia_Desbloqueia_Cliente]
+@CodigoCliente int = NULL,
+@Loja int = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@Bloquear bit = NULL,
+@Motivo varchar(255) = NULL
+AS
+UPDATE [Clientes] SET [Não aceitar Pendura] = @Bloquear, [Observação Bloqueio] = @Motivo, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador
+WHERE [Código Cliente] = @CodigoCliente AND [Loja] = @Loja
+GO
+CREATE PROCEDURE [Bloqueia_Desbloqueia_Conta_Assinada]
+@CodigoCliente int = NULL,
+@Loja int = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@Bloquear bit = NULL
+AS
+UPDATE [Clientes] SET [Não aceitar Pendura] = @Bloquear, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador
+WHERE [Código Cliente] = @CodigoCliente AND [Loja] = @Loja
+GO

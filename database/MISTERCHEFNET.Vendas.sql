@@ -234,3 +234,29 @@ CREATE PROCEDURE [Status_Entrega_Delete]
 AS
 DELETE FROM [StatusEntrega] WHERE [Pedido] = @Pedido AND [Terminal] = @Terminal
 GO
+CREATE PROCEDURE [Muda_Consumacao]
+@Cartao decimal(18,4) = NULL,
+@Homem bit = NULL,
+@ValorConsumacao decimal(18,4) = NULL
+AS
+UPDATE [Cartoes Gerados] SET [Homem] = @Homem, [Valor Consumação] = @ValorConsumacao WHERE [Cartão] = @Cartao
+GO
+CREATE PROCEDURE [Muda_Sexo]
+@Cartao decimal(18,4) = NULL,
+@Homem bit = NULL,
+@ValorConsumacao decimal(18,4) = NULL
+AS
+UPDATE [Cartoes Gerados] SET [Homem] = @Homem, [Valor Consumação] = @ValorConsumacao WHERE [Cartão] = @Cartao
+GO
+CREATE PROCEDURE [Muda_Limite]
+@Cartao decimal(18,4) = NULL,
+@Limite decimal(18,4) = NULL
+AS
+UPDATE [Cartoes Gerados] SET [Limite] = @Limite WHERE [Cartão] = @Cartao
+GO
+CREATE PROCEDURE [Tira_Consumacao]
+@Cartao decimal(18,4) = NULL,
+@Consumacao bit = NULL
+AS
+UPDATE [Cartoes Gerados] SET [consumação] = @Consumacao WHERE [Cartão] = @Cartao
+GO

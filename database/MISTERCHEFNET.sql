@@ -576,7 +576,9 @@ CREATE TABLE [Cartoes Gerados] (
 [Mesa] int NULL,
 [Pre Pago] decimal(18,4) NULL,
 [Código Cliente] int NULL,
-[Loja Cliente] decimal(18,4) NULL
+[Loja Cliente] decimal(18,4) NULL,
+[Limite] decimal(18,4) NULL,
+[Passou Portaria] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Cartões Ocorrencias] (
@@ -6457,8 +6459,10 @@ AS
 SELECT * FROM [Cadastro Portaria] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Infos_Cartao]
+@Cartao decimal(18,4) = NULL
 AS
-SELECT * FROM [Cadastro Portaria]
+SELECT [Cartão], [Nome Cliente], [Homem], [consumação] AS [Consumação], [Valor Consumação], [Valor Consumação Homem], [Valor Consumação Mulher], [Limite], [Passou Portaria], [Código Cliente], [Loja Cliente], [Mesa], [Pre Pago]
+FROM [Cartoes Gerados] WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Update_Cartao_Gerado]
 @Cartao decimal(18,4) = NULL,
