@@ -63,7 +63,7 @@ Partial Public Class Frm_Ferramentas
             End If
 
             'Apaga todos os subgrupos do sistema e os grupos
-            If (QueryExecuteBD(Config.ConexaoDadosLocal, "DELETE FROM [Grupo Subgrupo]")) = False Then
+            If (DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, "DELETE FROM [Grupo Subgrupo]")) = False Then
                 ImportaGruposColibriWin = True
                 Exit Function
             End If
@@ -94,7 +94,7 @@ Partial Public Class Frm_Ferramentas
                     stringSQLInsert = stringSQLInsert & "," & crtBooleano(False)
                     stringSQLInsert = stringSQLInsert & "," & crtNumero(0)
                     stringSQLInsert = stringSQLInsert & "," & crtBooleano(False)
-                    If QueryExecuteBD(Config.ConexaoDadosLocal, stringSQLInsert) = False Then
+                    If DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, stringSQLInsert) = False Then
                         ImportaGruposColibriWin = True
                         Exit Function
                     End If
@@ -119,7 +119,7 @@ Partial Public Class Frm_Ferramentas
                         stringSQLInsert = stringSQLInsert & "," & crtBooleano(False)
                         stringSQLInsert = stringSQLInsert & "," & crtNumero(0)
                         stringSQLInsert = stringSQLInsert & "," & crtBooleano(False)
-                        If QueryExecuteBD(Config.ConexaoDadosLocal, stringSQLInsert) = False Then
+                        If DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, stringSQLInsert) = False Then
                             ImportaGruposColibriWin = True
                             Exit Function
                         End If
@@ -172,7 +172,7 @@ Partial Public Class Frm_Ferramentas
                 If CDbl2(tabelaConsulta("Preço Venda")) <> CDbl2(ComCLS.Retorno2) Then
                     MsgBox("Código: " & tabelaConsulta("Código Produto") & " - " & tabelaConsulta("Nome Produto") & " tem preços diferentes: " & CDbl2(tabelaConsulta("Preço Venda")) & "<>" & CDbl2(ComCLS.Retorno2))
                 End If
-                QueryExecuteBD(Config.ConexaoDadosLocal, "Update Estoque set [Local Impressão]=" & C_Texto(tabelaConsulta("Local Impressão")) & " Where [Código Produto]=" & tabelaConsulta("Código Produto"))
+                DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, "Update Estoque set [Local Impressão]=" & C_Texto(tabelaConsulta("Local Impressão")) & " Where [Código Produto]=" & tabelaConsulta("Código Produto"))
             End If
         End While
 

@@ -42,4 +42,7 @@ Partial Class Frm_Ferramentas
     Friend WithEvents cboMenuECFValizaZAutomatica As DevExpress.XtraBars.BarSubItem
     Friend WithEvents btnMenuECFValizaZAutomaticaLiberar As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents cboMenuImpressoras As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuECFAjustaHoraVeraoPririro As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuECFConfiguraAvancoLinhaPririro As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents pbxLogoPririro As System.Windows.Forms.PictureBox
 End Class

@@ -134,7 +134,7 @@ Partial Public Class Frm_Ferramentas
             ' There is no WHERE clause, so every row of the local sales configuration is switched
             ' on.
             Dim Query As String = "UPDATE [Configurações Vendas] SET [Regime Especial] = 1"
-            If QueryExecuteBD(Config.ConexaoDadosLocal, Query, False, True, False) = False Then
+            If DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, Query, False, True, False) = False Then
                 MsgBox("Erro ao atualizar banco de configurações !", MsgBoxStyle.Critical, "Ferramentas.net")
                 Exit Sub
             End If
@@ -149,7 +149,7 @@ Partial Public Class Frm_Ferramentas
             ' Switches off every row of the local sales configuration, the same as the activate
             ' action.
             Dim Query As String = "UPDATE [Configurações Vendas] SET [Regime Especial] = 0"
-            If QueryExecuteBD(Config.ConexaoDadosLocal, Query, False, True, False) = False Then
+            If DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, Query, False, True, False) = False Then
                 MsgBox("Erro ao atualizar banco de configurações!", MsgBoxStyle.Critical, "Ferramentas.net")
                 Exit Sub
             End If
@@ -183,11 +183,11 @@ Partial Public Class Frm_Ferramentas
             ' one slot past the last store filled.
             Dim ii As Integer = 1
             While True
-                Dim Query As String = "UPDATE [Estoque] SET [Quantidade Estoque] = 0 WHERE [Loja] = " & arzLoja(ii).Numero()
+                Dim Query As String = "UPDATE [Estoque] SET [Quantidade Estoque] = 0 WHERE [Loja] = " & arzLoja(ii).Numero
 
                 ' There is no transaction across stores. If store 3 fails, stores 1 and 2 stay
                 ' zeroed and the function returns False.
-                If QueryExecuteBD(Config.ConexaoDados, Query, False, True, False) = False Then
+                If DBUtil.QueryExecuteBD(Config.ConexaoDados, Query, False, True, False) = False Then
                     MontaMsgBoxLocal("Erro ao zerar estoque Loja " & arzLoja(ii).Numero & "!", 3, "Ferramentas.net")
                     Exit Function
                 End If
@@ -230,8 +230,8 @@ Partial Public Class Frm_Ferramentas
             Dim ii As Integer = 1
             While True
                 ' Unlike the stock zeroing, no movement history is written for orders.
-                Dim Query As String = "UPDATE [Estoque] SET [Encomendado] = 0 WHERE [Loja] = " & arzLoja(ii).Numero()
-                If QueryExecuteBD(Config.ConexaoDados, Query, False, True, False) = False Then
+                Dim Query As String = "UPDATE [Estoque] SET [Encomendado] = 0 WHERE [Loja] = " & arzLoja(ii).Numero
+                If DBUtil.QueryExecuteBD(Config.ConexaoDados, Query, False, True, False) = False Then
                     MontaMsgBoxLocal("Erro ao zerar encomendado Loja " & arzLoja(ii).Numero & "!", 3, "Ferramentas.net")
                     Exit Function
                 End If
@@ -271,9 +271,9 @@ Partial Public Class Frm_Ferramentas
 
             Dim ii As Integer = 1
             While True
-                Dim Query As String = "UPDATE [Estoque Auxiliar] SET [Quantidade Estoque] = 0 WHERE [Loja] = " & arzLoja(ii).Numero()
+                Dim Query As String = "UPDATE [Estoque Auxiliar] SET [Quantidade Estoque] = 0 WHERE [Loja] = " & arzLoja(ii).Numero
 
-                If QueryExecuteBD(Config.ConexaoDados, Query, False, True, False) = False Then
+                If DBUtil.QueryExecuteBD(Config.ConexaoDados, Query, False, True, False) = False Then
                     MontaMsgBoxLocal("Erro ao zerar estoque auxiliar Loja " & arzLoja(ii).Numero & "!", 3, "Ferramentas.net")
                     Exit Function
                 End If
@@ -315,9 +315,9 @@ Partial Public Class Frm_Ferramentas
             Dim ii As Integer = 1
             While True
                 ' Deletes the auxiliary rows outright and writes no history.
-                Dim Query As String = "DELETE FROM [Estoque Auxiliar] " & "WHERE [Loja] = " & arzLoja(ii).Numero()
+                Dim Query As String = "DELETE FROM [Estoque Auxiliar] " & "WHERE [Loja] = " & arzLoja(ii).Numero
 
-                If QueryExecuteBD(Config.ConexaoDados, Query, False, True, False) = False Then
+                If DBUtil.QueryExecuteBD(Config.ConexaoDados, Query, False, True, False) = False Then
                     MontaMsgBoxLocal("Erro ao eliminar estoque auxiliar Loja " & arzLoja(ii).Numero & "!", 3, "Ferramentas.net")
                     Exit Function
                 End If
@@ -407,7 +407,7 @@ Partial Public Class Frm_Ferramentas
                     Query = Query & "				to disk = @FileName            "
                     ' Connects to master because the backup names MISTERCHEFNET as its target.
                     ' Pooling is off so this connection is not kept open afterwards.
-                    If QueryExecuteBD("data source=" & Config.ServidorDados & ";database=master; UID=" & Config.UsuarioDados & "; pwd=" & Config.SenhaDados & ";Pooling = false;", Query, False, True, False) = False Then
+                    If DBUtil.QueryExecuteBD("data source=" & Config.ServidorDados & ";database=master; UID=" & Config.UsuarioDados & "; pwd=" & Config.SenhaDados & ";Pooling = false;", Query, False, True, False) = False Then
                         MsgBox("Erro ao efetuar backup no servidor !", MsgBoxStyle.Critical, "Ferramentas.net")
                         Exit Function
                     End If
@@ -417,7 +417,7 @@ Partial Public Class Frm_Ferramentas
 
             ' The local register is cleared before the signed entries on the data server. If this
             ' step fails, the server rows are left untouched.
-            If QueryExecuteBD(Config.ConexaoDadosLocal, "Execute Limpa_Caixa_Aberto", False, True, False) = False Then
+            If DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, "Execute Limpa_Caixa_Aberto", False, True, False) = False Then
                 ZeraCaixaAberto = False
                 Exit Function
             End If
@@ -426,7 +426,7 @@ Partial Public Class Frm_Ferramentas
             ' written to movement and with no closing number.
             Query = "DELETE FROM [Conta Corrente Assinada] " & "WHERE [Nº Caixa Unificado] = " & crtNumero(strNumero_Caixa) & " AND [Gravar em Moviment] = 1 AND [Nº Fechamento] IS NULL"
 
-            If QueryExecuteBD(Config.ConexaoDados, Query, False, True, False) = False Then
+            If DBUtil.QueryExecuteBD(Config.ConexaoDados, Query, False, True, False) = False Then
                 MsgBox("Erro ao zerar as assinadas !", MsgBoxStyle.Critical, "Ferramentas.net")
                 Exit Function
             End If

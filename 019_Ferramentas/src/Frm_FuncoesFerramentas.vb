@@ -196,11 +196,11 @@ Module Frm_FuncoesFerramentas
         TelaSenha = False
         Try
             Dim frm As New FRM_Senha
-            frm.InicioPrograma = InicioPrograma
-            frm.TelaAcesso = TelaAcesso
-            frm.TipoOperacao = TipoOperacao
+            frm.abertura = InicioPrograma
+            frm.tela = TelaAcesso
+            frm.tipoAcesso = TipoOperacao
             frm.ShowDialog()
-            If AcessoPermitido = True Then
+            If ClassesMisterChefNet.ClasseFuncoesGerais.AcessoPermitido = True Then
                 TelaSenha = True
                 Exit Function
             End If
