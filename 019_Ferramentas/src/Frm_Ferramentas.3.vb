@@ -42,8 +42,8 @@ Partial Public Class Frm_Ferramentas
         End Try
     End Sub
 
-    Private Sub PwBtFim_Click(sender As Object, e As EventArgs)
-
+    Private Sub PwBtFim_Click(sender As Object, e As EventArgs) Handles btnFim.ItemClick
+        Close()
     End Sub
 
     Private Sub AdicionaImpressora(Modelo As String, Expandido As String, Normal As String, CorteParcial As String, CorteTotal As String, Foto As String)
@@ -129,7 +129,7 @@ Partial Public Class Frm_Ferramentas
         End Try
     End Sub
 
-    Private Sub PBMenuECF_RegimeEspecial_Ativar_Click(sender As Object, e As EventArgs)
+    Private Sub PBMenuECF_RegimeEspecial_Ativar_Click(sender As Object, e As EventArgs) Handles btnMenuECF_RegimeEspecial_Ativar.ItemClick
         Try
             ' There is no WHERE clause, so every row of the local sales configuration is switched
             ' on.
@@ -144,7 +144,7 @@ Partial Public Class Frm_Ferramentas
         End Try
     End Sub
 
-    Private Sub PBMenuECF_RegimeEspecial_Desativar_Click(sender As Object, e As EventArgs)
+    Private Sub PBMenuECF_RegimeEspecial_Desativar_Click(sender As Object, e As EventArgs) Handles MenuECF_RegimeEspecial_Desativar.ItemClick
         Try
             ' Switches off every row of the local sales configuration, the same as the activate
             ' action.

@@ -42,7 +42,7 @@ Partial Public Class Frm_Ferramentas
     ''' Exceptions end here without a message. The only feedback is the message boxes
     ''' InicializaImpostos shows itself.
     ''' </summary>
-    Private Sub PbMenuECF_InicializaImpostos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PbMenuECF_InicializaImpostos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMenuECF_InicializaImpostos.ItemClick
         Try
             InicializaImpostos()
 

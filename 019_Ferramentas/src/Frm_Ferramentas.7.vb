@@ -249,14 +249,14 @@ Partial Public Class Frm_Ferramentas
 
 #Region "ROTINAS ECF"
 
-    Private Sub PbMenuECFAjustaHoraVeraoBematech_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PbMenuECFAjustaHoraVeraoBematech_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMenuECFAjustaHoraVeraoBematech.ItemClick
         Try
             UsarECF.AlteraHoraVeraoECF("BEMATECH", Config.Config_Perifericos_PortaECF, True)
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub PbMenuECFAjustaHoraVeraoDarumaAjustar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PbMenuECFAjustaHoraVeraoDarumaAjustar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMenuECFAjustaHoraVeraoDarumaAjustar.ItemClick
         Try
             UsarECF.AlteraHoraVeraoECF("DARUMA", Config.Config_Perifericos_PortaECF, True)
         Catch ex As Exception
