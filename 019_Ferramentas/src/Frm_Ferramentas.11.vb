@@ -131,7 +131,7 @@ Partial Public Class Frm_Ferramentas
             If Retorno <> "" Then
 
                 wb.close()
-                Runtime.InteropServices.Marshal.ReleaseComObject(excel)
+                If Runtime.InteropServices.Marshal.IsComObject(excel) Then Runtime.InteropServices.Marshal.ReleaseComObject(excel)
                 excel = Nothing
                 ' Collect, wait for finalizers, collect again, so wrappers that are still pending
                 ' get released.

@@ -825,7 +825,7 @@ Partial Public Class Frm_Ferramentas
             If xlApp IsNot Nothing Then
                 ' Releasing the COM reference lets the Excel instance started above shut down once
                 ' no other reference to it remains.
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
+                If System.Runtime.InteropServices.Marshal.IsComObject(xlApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
             End If
 
             xlApp = Nothing

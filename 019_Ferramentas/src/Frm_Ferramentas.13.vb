@@ -730,7 +730,7 @@ Partial Public Class Frm_Ferramentas
                 wbEstoque.close()
             End If
             If xlsFerramentas IsNot Nothing Then
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(xlsFerramentas)
+                If System.Runtime.InteropServices.Marshal.IsComObject(xlsFerramentas) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlsFerramentas)
             End If
             xlsFerramentas = Nothing
             System.GC.Collect()

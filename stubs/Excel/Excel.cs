@@ -1,7 +1,9 @@
 // Stands in for Microsoft Excel as reached through Microsoft.Office.Interop.Excel (there is no
 // Excel or COM here): Workbooks.Open reads a workbook (.xls, .xlsx, .xlsb) whole with the
 // ExcelDataReader package; its sheets give cells by row and column with their values and the
-// text Excel shows for them (number formats through ExcelNumberFormat).
+// text Excel shows for them (number formats through ExcelNumberFormat). CreateObject("Excel.Application")
+// (019's late-bound import) makes the Application by its ProgId: the last workbook opened is the
+// active one, Sheets("name").Select() makes that sheet active, and Range("A1") reads from it.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -13,15 +15,20 @@ using ExcelNumberFormat;
 
 namespace Microsoft.Office.Interop.Excel
 {
+    [System.Runtime.InteropServices.ProgId("Excel.Application")]
     public class Application
     {
         public Workbooks Workbooks { get; } = new Workbooks();
+        public Workbook ActiveWorkbook { get { return Workbooks.Ativo; } }
+        // a cell or block of the active sheet, by address ("A1", "A1:C3")
+        public Range Range(object Cell1, object Cell2 = null) { return Workbooks.Ativo.Ativa.Range(Cell1, Cell2); }
         // Workbooks are read whole when opened, so nothing stays open to release.
         public void Quit() { }
     }
 
     public class Workbooks
     {
+        internal Workbook Ativo;
         public Workbook Open(string Filename)
         {
             var planilhas = new List<Worksheet>();
@@ -41,17 +48,24 @@ namespace Microsoft.Office.Interop.Excel
                             if (valor != null) celulas[Worksheet.Chave(linha, c + 1)] = new Celula(valor, leitor.GetNumberFormatString(c));
                         }
                     }
-                    planilhas.Add(new Worksheet(celulas));
+                    planilhas.Add(new Worksheet(celulas, leitor.Name));
                 } while (leitor.NextResult());
             }
-            return new Workbook(planilhas);
+            Ativo = new Workbook(planilhas);
+            return Ativo;
         }
     }
 
     public class Workbook
     {
         public Sheets Sheets { get; }
-        internal Workbook(List<Worksheet> planilhas) { Sheets = new Sheets(planilhas); }
+        internal Worksheet Ativa;
+        internal Workbook(List<Worksheet> planilhas)
+        {
+            Sheets = new Sheets(planilhas);
+            foreach (var p in planilhas) p.Pasta = this;
+            Ativa = planilhas.FirstOrDefault();
+        }
         public void Close() { }
     }
 
@@ -60,6 +74,19 @@ namespace Microsoft.Office.Interop.Excel
         private readonly List<Worksheet> planilhas;
         internal Sheets(List<Worksheet> planilhas) { this.planilhas = planilhas; }
         public IEnumerator GetEnumerator() { return planilhas.GetEnumerator(); }
+        // a sheet by its name or by its number (from 1), as Excel finds it
+        public Worksheet this[object Index]
+        {
+            get
+            {
+                Worksheet p = Index is string nome
+                    ? planilhas.FirstOrDefault(x => string.Equals(x.Name, nome, StringComparison.OrdinalIgnoreCase))
+                    : (Convert.ToInt32(Index) >= 1 && Convert.ToInt32(Index) <= planilhas.Count ? planilhas[Convert.ToInt32(Index) - 1] : null);
+                if (p == null) throw new System.Runtime.InteropServices.COMException("Subscrito fora do intervalo", unchecked((int)0x8002000B));
+                return p;
+            }
+        }
+        public int Count { get { return planilhas.Count; } }
     }
 
     internal class Celula
@@ -69,10 +96,13 @@ namespace Microsoft.Office.Interop.Excel
         public Celula(object valor, string formato) { Valor = valor; Formato = formato; }
     }
 
-    public class Worksheet
+    public partial class Worksheet
     {
         private readonly Dictionary<long, Celula> celulas;
-        internal Worksheet(Dictionary<long, Celula> celulas) { this.celulas = celulas; }
+        internal Workbook Pasta;
+        public string Name { get; }
+        internal Worksheet(Dictionary<long, Celula> celulas, string nome = "") { this.celulas = celulas; Name = nome; }
+        public void Select() { Pasta.Ativa = this; }
         internal static long Chave(int linha, int coluna) { return (long)linha << 16 | (uint)coluna; }
         internal Celula Celula(int linha, int coluna) { Celula c; return celulas.TryGetValue(Chave(linha, coluna), out c) ? c : null; }
 
@@ -92,8 +122,25 @@ namespace Microsoft.Office.Interop.Excel
 
         public Range Range(object Cell1, object Cell2 = null)
         {
-            Range a = (Range)Cell1, b = (Range)(Cell2 ?? Cell1);
+            Range a = Cell1 as Range ?? Endereco((string)Cell1), b = Cell2 == null ? a : Cell2 as Range ?? Endereco((string)Cell2);
             return new Range(this, Math.Min(a.Row, b.Row), Math.Min(a.Column, b.Column), Math.Max(a.UltimaLinha, b.UltimaLinha), Math.Max(a.UltimaColuna, b.UltimaColuna));
+        }
+    }
+
+    public partial class Worksheet
+    {
+        // "B7" or "A1:C3" as a block of this sheet
+        private Range Endereco(string endereco)
+        {
+            string[] partes = endereco.Replace("$", "").Split(':');
+            var celulas = partes.Select(x =>
+            {
+                int i = 0, coluna = 0;
+                while (i < x.Length && char.IsLetter(x[i])) coluna = coluna * 26 + (char.ToUpperInvariant(x[i++]) - 'A' + 1);
+                return (linha: int.Parse(x.Substring(i)), coluna);
+            }).ToList();
+            var fim = celulas[celulas.Count - 1];
+            return new Range(this, celulas[0].linha, celulas[0].coluna, fim.linha, fim.coluna);
         }
     }
 
