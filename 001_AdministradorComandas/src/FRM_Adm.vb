@@ -628,7 +628,7 @@ Public Class FRM_Adm
 
 
                         Dim objBanco As New Util.Banco(Configuracoes.Config.ConexaoDados)
-                        Dim tabela As DataTable = objBanco.ds(sql, False)
+                        Dim tabela As DataSet = objBanco.ds(sql, False)
 
                         _json.WriteXMLJson(tabela, ComandaEletronica.[Enum].TipoArquivoEnum.Estoque, numeroCNPJ)
 
@@ -668,7 +668,7 @@ Public Class FRM_Adm
 
 
                         Dim objBanco As New Util.Banco(Configuracoes.Config.ConexaoDados)
-                        Dim tabela As DataTable = objBanco.ds(sql, False)
+                        Dim tabela As DataSet = objBanco.ds(sql, False)
                         _json.WriteXMLJson(tabela, ComandaEletronica.[Enum].TipoArquivoEnum.Funcionario, numeroCNPJ)
 
                         resposta = "1"
@@ -690,7 +690,7 @@ Public Class FRM_Adm
                         Dim numeroCNPJ As String = Mid(arq.Name, 12, arq.Name.Length - 15)
                         Dim sql As String = "Exec Observacoes_Carrega_Lista"
                         Dim objBanco As New Util.Banco(Configuracoes.Config.ConexaoDados)
-                        Dim tabela As DataTable = objBanco.ds(sql, False)
+                        Dim tabela As DataSet = objBanco.ds(sql, False)
                         _json.WriteXMLJson(tabela, ComandaEletronica.[Enum].TipoArquivoEnum.Observacoes, numeroCNPJ)
                         resposta = "1"
                     Catch ex As Exception
@@ -714,7 +714,7 @@ Public Class FRM_Adm
                         sql &= "FROM " & vbNewLine
                         sql &= "    [Observações Subgrupos] " & vbNewLine
                         Dim objBanco As New Util.Banco(Configuracoes.Config.ConexaoDados)
-                        Dim tabela As DataTable = objBanco.ds(sql, False)
+                        Dim tabela As DataSet = objBanco.ds(sql, False)
 
                         _json.WriteXMLJson(tabela, ComandaEletronica.[Enum].TipoArquivoEnum.ObservacoesSubgrupo, numeroCNPJ)
 
@@ -747,7 +747,7 @@ Public Class FRM_Adm
                         sqlStr = sqlStr & " [Grupo] = 'SUBGRUPO' AND " & vbNewLine
                         sqlStr = sqlStr & " [Loja] = " & Funcoes_ADM.crtNumero(ClasseFuncoesGerais.ConfigLoja) & vbNewLine
                         Dim objBanco As New Util.Banco(Configuracoes.Config.ConexaoDados)
-                        Dim tabela As DataTable = objBanco.ds(sqlStr, False)
+                        Dim tabela As DataSet = objBanco.ds(sqlStr, False)
 
                         _json.WriteXMLJson(tabela, ComandaEletronica.[Enum].TipoArquivoEnum.Subgrupo, numeroCNPJ)
 
@@ -770,7 +770,7 @@ Public Class FRM_Adm
                         Dim numeroCNPJ As String = Mid(arq.Name, 7, arq.Name.Length - 10)
                         Dim sqlStr As String = "Exec Motivos_Cancelamento_Carrega_Grade "
                         Dim objBanco As New Util.Banco(Configuracoes.Config.ConexaoDados)
-                        Dim tabela As DataTable = objBanco.ds(sqlStr, False)
+                        Dim tabela As DataSet = objBanco.ds(sqlStr, False)
 
                         _json.WriteXMLJson(tabela, ComandaEletronica.[Enum].TipoArquivoEnum.Motivo, numeroCNPJ)
 
@@ -794,7 +794,7 @@ Public Class FRM_Adm
                         Dim valor As String = ReadLine(LeituraPocket, 1)
                         Dim sqlStr As String = "Exec SetoresdeImpressaoRF_Seleciona " & Util.Texto.banco(valor, 0, False)
                         Dim objBanco As New Util.Banco(Configuracoes.Config.ConexaoDados)
-                        Dim tabela As DataTable = objBanco.ds(sqlStr, False)
+                        Dim tabela As DataSet = objBanco.ds(sqlStr, False)
 
                         _json.WriteXMLJson(tabela, ComandaEletronica.[Enum].TipoArquivoEnum.SetoresImpressaoRF, numeroCNPJ)
 
@@ -823,7 +823,7 @@ Public Class FRM_Adm
                             conn = Configuracoes.Config.ConexaoDadosLocal
                         End If
                         Dim objBanco As New Util.Banco(conn)
-                        Dim tabela As DataTable = objBanco.ds(sqlStr, False)
+                        Dim tabela As DataTable = objBanco.ds(sqlStr, False).Tables(0)
 
                         If Not IsDBNull(tabela.Rows(0)(request_CampoBD)) Then
                             resposta = "1" & vbNewLine
@@ -854,7 +854,7 @@ Public Class FRM_Adm
                         sql &= "FROM [Adicionais]"
                         sql &= "WHERE [Loja] = " & ClasseFuncoesGerais.ConfigLoja
                         Dim objBanco As New Util.Banco(Configuracoes.Config.ConexaoDados)
-                        Dim tabela As DataTable = objBanco.ds(sql, False)
+                        Dim tabela As DataSet = objBanco.ds(sql, False)
                         _json.WriteXMLJson(tabela, ComandaEletronica.[Enum].TipoArquivoEnum.Adicional, numeroCNPJ)
                         resposta = "1"
                     Catch ex As Exception
@@ -875,7 +875,7 @@ Public Class FRM_Adm
                         Dim numeroCNPJ As String = Mid(arq.Name, 16, arq.Name.Length - 19)
                         Dim sql As String = "Exec Pagamento_Seleciona_Cartoes_Credito " & ConsumacaoServico.Formata_Numerico_Dados(ClasseFuncoesGerais.ConfigLoja) & ",''"
                         Dim objBanco As New Util.Banco(Configuracoes.Config.ConexaoDados)
-                        Dim tabela As DataTable = objBanco.ds(sql, False)
+                        Dim tabela As DataSet = objBanco.ds(sql, False)
 
                         _json.WriteXMLJson(tabela, ComandaEletronica.[Enum].TipoArquivoEnum.FormasPagamento, numeroCNPJ)
                         resposta = "1"

@@ -323,6 +323,33 @@ Partial Public Class ClasseFuncoesGerais
         Return ValorRetorno
     End Function
 
+    ' Libera a impressão de um número em espera pedida por um coletor (AdministradorComandas,
+    ' pedido "Impresso"/ESPERA): o operador e a senha enviados pelo coletor têm de conferir com
+    ' o cadastro (9999 com a senha mestre) e o operador precisa de acesso ao módulo pedido.
+    Public Function PasswordEsperaPRT(ByVal strConn As String, ByVal Operador As String, ByVal Password As String, _
+                                      ByVal Modulo As String, ByVal Terminal As String, ByVal Numero As String, _
+                                      ByVal Coletor As String, ByVal ModeloECF As String, ByVal Motivo As String) As Boolean
+        Dim Cripto As ClasseSegurancaInterna
+        PasswordEsperaPRT = False
+        Try
+            If Not IsNumeric(Operador) Then Exit Function
+            If Operador = "9999" Then
+                Return RetornaMasterPassword(Password)
+            End If
+            If Not ProcuraCampoBD1("Senha", strConn, "Execute Funcionarios_Seleciona_Usuario " & Formata_Numerico_Dados(Operador) & "," & Formata_Numerico_Dados(ConfigLojaPadrao), False, True) Then
+                Exit Function
+            End If
+            Cripto = New ClasseSegurancaInterna
+            If Cripto.CriptografaMisterChef(Retorno1.Trim, False).ToUpper <> Password.ToUpper Then
+                Exit Function
+            End If
+            PasswordEsperaPRT = ChecaDireitoAcesso(Modulo, Operador)
+        Catch Ex As Exception
+            MontaMsgErro(Ex.Message, True)
+            MontaInsertErro(Ex.Message)
+        End Try
+    End Function
+
     Public Function Calendario_Recebimento_Update(ByVal strConn As String, ByVal Controle As String, ByVal Loja As String, _
                                                   ByVal DataCaixa As String, ByVal Caixa As String, ByVal Fechamento As String, _
                                                   ByVal TipoPagamento As String, ByVal Compensado As Boolean, _
