@@ -1,0 +1,116 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.Serialization
+Imports ClassesMisterChefNet
+Imports Xunit
+
+''' <summary>
+''' The handheld file drop of the order administrator (FRM_Adm.Verifica_Solicitacoes): a request
+''' file in C:\Ms\Comandas is answered in C:\Ms\Comandas\Resp under the same name and taken away.
+''' The form is made as its constructor leaves it after the licence check (Licenca_Pocket set).
+''' </summary>
+Public Class ComandasTests
+    Private Const Mesa As Integer = 9231
+
+    Public Sub New()
+        Ambiente.Prepara()
+        Directory.CreateDirectory(Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas/Resp"))
+        Modulo.GetField("Licenca_Pocket").SetValue(Nothing, 1)
+    End Sub
+
+    ' the licence check: a licence record that is not this machine's is refused
+    <Fact>
+    Public Sub LicencaDeOutraMaquinaRecusada()
+        Dim aceita As Boolean = True
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() aceita = CBool(Modulo.GetMethod("AtribuiLicencas").Invoke(Nothing, {New String(" "c, 2000), False})))
+        Assert.False(aceita)
+        Assert.Contains(mensagens, Function(m) m.Contains("chave de segurança 1"))
+    End Sub
+
+    ' J-001-7 (the issue's check): the bill check of a table answers with the table's items
+    <Fact>
+    Public Sub ConferenciaRespondeItensDaMesa()
+        Configura()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço]) VALUES " &
+                          "(" & Mesa & ", 1, '101', 'CHOPP 300ML', 2, 8.5, 1, 1), (" & Mesa & ", 1, '202', 'PICANHA', 1, 59.9, 2, 1)")
+        Try
+            Dim resposta = Solicita("Conferencia7.txt", Mesa & vbCrLf & "0")
+            Dim linhas = resposta.Split({vbCrLf}, StringSplitOptions.None)
+            Assert.Equal("1", linhas(0))
+            Assert.Equal("4", linhas(1))
+            Assert.StartsWith("101", linhas(2))
+            Assert.Contains("CHOPP 300ML", linhas(2))
+            Assert.StartsWith("202", linhas(3))
+            Assert.Contains("PICANHA", linhas(3))
+            Assert.False(File.Exists(Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas/Conferencia7.txt")))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        End Try
+    End Sub
+
+    ' J-001-2: a waiter's sign-in for a module is refused with a wrong password and accepted with his own
+    <Fact>
+    Public Sub LoginConfereSenhaDoGarcom()
+        Configura()
+        Dim cripto As New ClasseSegurancaInterna
+        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & cripto.CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
+        Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'MENU FUNÇÕES'")
+        Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Visualizar]) VALUES (1, 1, 'PDV', 'MENU FUNÇÕES', 1)")
+        Try
+            Assert.StartsWith("0", Solicita("login71.txt", "MENU FUNCOES" & vbCrLf & "1" & vbCrLf & "9999" & vbCrLf))
+            Assert.StartsWith("1", Solicita("login72.txt", "MENU FUNCOES" & vbCrLf & "1" & vbCrLf & "4321" & vbCrLf))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'MENU FUNÇÕES'")
+        End Try
+    End Sub
+
+    ' J-001-10: the subgroups shown for sale go to the handheld as XML and JSON
+    <Fact>
+    Public Sub SubgruposExportadosEmXmlEJson()
+        Configura()
+        Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] = 'SUBGRUPO TESTE POCKET'")
+        Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Descrição], [Ordem], [Exibir na Venda], [Grupo], [Loja]) VALUES ('SUBGRUPO TESTE POCKET', 7, 1, 'SUBGRUPO', 1)")
+        Try
+            Assert.StartsWith("1", Solicita("Subgrupos7.txt", ""))
+            Assert.Contains("SUBGRUPO TESTE POCKET", File.ReadAllText(Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas/Resp/SubGrupo7.xml")))
+            Assert.Contains("""Descricao"":""SUBGRUPO TESTE POCKET""", File.ReadAllText(Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas/Resp/SubGrupo7.json")))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] = 'SUBGRUPO TESTE POCKET'")
+        End Try
+    End Sub
+
+    ' the settings the program reads at Load (ConfiguracaoMrCHEF), through its own ComCLS
+    Private Shared Sub Configura()
+        Dim comCls = CType(Modulo.GetField("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
+        Assert.True(comCls.ConfiguracaoMrCHEF(True, False))
+    End Sub
+
+    Private Shared ReadOnly Property Modulo As Type
+        Get
+            Return GetType(FRM_Adm).Assembly.GetType("Administrador_Comandas.Funcoes_ADM")
+        End Get
+    End Property
+
+    ' drops a request, runs one pass of the form's polling and returns the answer
+    Private Function Solicita(ByVal nome As String, ByVal texto As String) As String
+        Dim pedido = Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas", nome)
+        Dim arqResposta = Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas/Resp", nome)
+        File.Delete(arqResposta)
+        File.WriteAllText(pedido, texto)
+        Dim adm = CType(FormatterServices.GetUninitializedObject(GetType(FRM_Adm)), FRM_Adm)
+        GetType(Windows.Forms.Form).GetConstructor(Type.EmptyTypes).Invoke(adm, Nothing)
+        For Each campo In GetType(FRM_Adm).GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.Name = "_json" OrElse f.Name = "ComSEG")
+            campo.SetValue(adm, Activator.CreateInstance(campo.FieldType))
+        Next
+        GetType(FRM_Adm).GetMethod("InitializeComponent", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(adm, Nothing)
+        Try
+            GetType(FRM_Adm).GetMethod("Verifica_Solicitacoes", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(adm, Nothing)
+        Finally
+            CType(GetType(FRM_Adm).GetProperty("Timer1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(adm), Windows.Forms.Timer).Enabled = False
+            adm.Dispose()
+        End Try
+        Assert.False(File.Exists(pedido))
+        Return File.ReadAllText(arqResposta)
+    End Function
+End Class
