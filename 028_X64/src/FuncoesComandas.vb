@@ -158,7 +158,7 @@ Module FuncoesComandas
 
             If ComCLS.ComPrint = True Then
                 'Neste caso o cliente está no padrao faz as devidas impressoes
-                If ComCLS.ValidaImpressoBoqueta(Configuracoes.Config.ConexaoDados, arMesa, Terminal, "Rot: Bqt", ComCLS.FrmVenda, "C:\Ms\Comandas\Setores\Setor" & Setor & ".ini") = False Then
+                If ComCLS.ValidaImpressoBoqueta(Configuracoes.Config.ConexaoDados, arMesa, Terminal, "Rot: Bqt", ComCLS.FrmVenda, "C:\Ms\Comandas\Setores\Setor" & Setor & ".ini", False, "", Nothing, "", "", "", "", "", "", "", False) = False Then
                     MensagemErro = "ERRO IMPRESSAO !"
                     EncerraRegistros = False
                     Exit Function
@@ -166,12 +166,12 @@ Module FuncoesComandas
 
                 ' A monitor failure sets only ComCLS.MENSAGEM_ERRO and returns False without
                 ' MensagemErro. The caller then falls back to its own generic message.
-                If ComCLS.ScreenViewImpresso(Configuracoes.Config.ConexaoDados, arMesa, Terminal, ComCLS.FrmVenda, False, ClasseFuncoesGerais.ConfigLoja, 0, EntregarMesa, 0, False) = False Then
+                If ComCLS.ScreenViewImpresso(Configuracoes.Config.ConexaoDados, arMesa, Terminal, ComCLS.FrmVenda, False, ClasseFuncoesGerais.ConfigLoja, 0, EntregarMesa, 0, False, "") = False Then
                     ComCLS.MENSAGEM_ERRO = "ERRO MONITOR !"
                     Exit Function
                 End If
 
-                If ComCLS.ImprimirPedidos(Configuracoes.Config.ConexaoDados, "Rot: 5", arMesa, Terminal, ComCLS.FrmVenda, "C:\Ms\Comandas\Setores\Setor" & Setor & ".ini", Configuracoes.Config.Config_Conta_Imprime_Cupom_Senha_Expandido) = False Then
+                If ComCLS.ImprimirPedidos(Configuracoes.Config.ConexaoDados, "Rot: 5", arMesa, Terminal, ComCLS.FrmVenda, "C:\Ms\Comandas\Setores\Setor" & Setor & ".ini", Configuracoes.Config.Config_Conta_Imprime_Cupom_Senha_Expandido, "", "", "", "", "", "", False, False, False, "") = False Then
                     MensagemErro = "ERRO IMPRESSAO !"
                     EncerraRegistros = False
                     Exit Function
@@ -583,7 +583,7 @@ Module FuncoesComandas
             EnviaInputTerminal(Terminal, "Acesso negado", "Atend:" & p_plus(0))
             Exit Function
         End If
-        If File.Exists("C:\Ms\Comandas\Setores\Setor" & SetorAtendente & ".ini") = False Then
+        If IO.File.Exists("C:\Ms\Comandas\Setores\Setor" & SetorAtendente & ".ini") = False Then
             CancelaTudo(Terminal, 0)
             EnviaInputTerminal(Terminal, "Setor nao", "Configurado" & p_plus(0))
             Exit Function
@@ -1186,7 +1186,7 @@ Module FuncoesComandas
             Exit Function
         End If
         Setor = ComCLS.Retorno1
-        If ComCLS.ConferenciaF1Cartao(Configuracoes.Config.ConexaoDados, "CAIXA", "c:\Ms\Comandas\Setores\Setor" & Setor & ".ini", mesa, 0) = False Then
+        If ComCLS.ConferenciaF1Cartao(Configuracoes.Config.ConexaoDados, "CAIXA", "c:\Ms\Comandas\Setores\Setor" & Setor & ".ini", mesa, 0, False, Configuracoes.Config.Config_Perifericos_Modelo_ECF) = False Then
             Exit Function
         End If
         Solicita_Conferencia = True
@@ -1490,7 +1490,7 @@ Module FuncoesComandas
     Function CarregaGridTotalLocal(ByVal strConn As String, ByVal Controle As Object, ByVal consulta As String) As Boolean
         Try
             CarregaGridTotalLocal = False
-            Controle.DataSource = ComCLS.CarregaGridTotal(strConn, consulta).Tables(0)
+            Controle.DataSource = ComCLS.CarregaGridTotal(strConn, consulta, Configuracoes.Config.TemWEB).Tables(0)
             CarregaGridTotalLocal = True
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message)
