@@ -40,7 +40,7 @@ Public Class Form1
 
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim vAutenticador As New ServicoSiteTELSAREX.Service1
+            Dim vAutenticador As New ServicoSiteTELSAREX_Alternativo.Service1
             ' The date is sent as a short date string in the current culture.
             txtRetorno.Text = vAutenticador.AutenticaSistemaMisterChef("autenticador", "misterchefnet", txtSerie.Text, txtComputador.Text, txtChave1.Text, txtChave2.Text, Now.ToShortDateString, "0", "0", "")
 
@@ -79,7 +79,7 @@ Public Class Form1
 
         If varquivo.ShowDialog() = DialogResult.OK Then
             Dim FuncoesdeSeguranca As New SegurancaMisterChef.ClasseCriptografia
-            par_Senha = FuncoesdeSeguranca.Criptografa(Le_Arquivo_TextoComum(varquivo.FileName), False, Chave)
+            par_Senha = FuncoesdeSeguranca.Criptografa(Le_Arquivo_Texto_Completo(varquivo.FileName), False, Chave)
             txtArquivoUsado.Text = varquivo.FileName
             ' The decrypted text holds the licence series in characters 1 to 8 and the computer
             ' code in 9 and 10, so "9670123405" gives series "96701234" and computer "05".

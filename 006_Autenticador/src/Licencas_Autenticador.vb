@@ -164,13 +164,13 @@ Module Licencas_Autenticador
     ''' </summary>
     Public ComCLS As New ClassesMisterChefNet.ClasseFuncoesGerais
     Public UsarNET As New ClassesInternet
-    Public UsarSite As New Autenticador.ServicoSiteTELSAREX.Service1
+    Public UsarSite As New Autenticador.ServicoSiteTELSAREX_Alternativo.Service1
     Public UsarSite_Alternativo As New Autenticador.ServicoSiteTELSAREX_Alternativo.Service1
     ''' <summary>
     ''' UsarSiteNovo is its own instance of the same proxy type as UsarSite, so state set on one is
     ''' not seen by the other.
     ''' </summary>
-    Public UsarSiteNovo As New Autenticador.ServicoSiteTELSAREX.Service1
+    Public UsarSiteNovo As New Autenticador.ServicoSiteTELSAREX_Alternativo.Service1
 
     ''' <summary>
     ''' The security file form passes this key to Criptografa, so every generated file depends on

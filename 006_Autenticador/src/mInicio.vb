@@ -19,7 +19,7 @@ Module mInicio
             AddHandler .UnhandledException, AddressOf CurrentDomain_UnhandledException
         End With
 
-        Application.Run(New FRM_Autenticador())
+        Application.Run(New Form1())
 
 
     End Sub

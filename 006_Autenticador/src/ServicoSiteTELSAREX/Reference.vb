@@ -412,4 +412,48 @@ Namespace ServicoSiteTELSAREX
             End Get
         End Property
     End Class
+    
+    ' The handlers of the proxy's Completed events (the proxy, Service1, is 014's
+    ' ServicoSiteTELSAREX_Alternativo.Service1, linked into this project).
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub AutenticaSistemaMisterChefCompletedEventHandler(ByVal sender As Object, ByVal e As AutenticaSistemaMisterChefCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub AutenticaSistemaMisterChefNovoCompletedEventHandler(ByVal sender As Object, ByVal e As AutenticaSistemaMisterChefNovoCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub AutenticaSistemaMisterChefNovo1CompletedEventHandler(ByVal sender As Object, ByVal e As AutenticaSistemaMisterChefNovo1CompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub AutenticaSistemaMisterChefNovoHashCompletedEventHandler(ByVal sender As Object, ByVal e As AutenticaSistemaMisterChefNovoHashCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub ConsultaLicencaMisterChefCompletedEventHandler(ByVal sender As Object, ByVal e As ConsultaLicencaMisterChefCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub GetPafPerfilCompletedEventHandler(ByVal sender As Object, ByVal e As GetPafPerfilCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub RetornaHistoricoCompletedEventHandler(ByVal sender As Object, ByVal e As RetornaHistoricoCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub GravaHistoricoCompletedEventHandler(ByVal sender As Object, ByVal e As GravaHistoricoCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub Retorna_SelecaoCompletedEventHandler(ByVal sender As Object, ByVal e As Retorna_SelecaoCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub LiberaValidacaoSistemaMisterChefCompletedEventHandler(ByVal sender As Object, ByVal e As LiberaValidacaoSistemaMisterChefCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub ConverteSistemaMisterChefCompletedEventHandler(ByVal sender As Object, ByVal e As ConverteSistemaMisterChefCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub VerificaLicenciamentoNFCeCompletedEventHandler(ByVal sender As Object, ByVal e As VerificaLicenciamentoNFCeCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub GravarLogSistemaCompletedEventHandler(ByVal sender As Object, ByVal e As GravarLogSistemaCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.18408")>  _
+    Public Delegate Sub RetornaHashAssinaturaCompletedEventHandler(ByVal sender As Object, ByVal e As RetornaHashAssinaturaCompletedEventArgs)
 End Namespace
