@@ -4,8 +4,8 @@ using System.Reflection;
 using System.Text;
 using System.Text.RegularExpressions;
 using System.Threading;
-using ClassesSelleRioNet.BancoDados.Util;
-using ClassesSelleRioNet.Configuracoes;
+using ClassesMisterChefNet.BancoDados.Util;
+using ClassesMisterChefNet.Configuracoes;
 using Util;
 
 namespace ScriptRunner
