@@ -704,6 +704,9 @@ class Executor : IDisposable
             case "sp_attach_db": case "sp_attach_single_file_db":
                 {
                     string db = Convert.ToString(args.FirstOrDefault(a => a.nome.Equals("@dbname", StringComparison.OrdinalIgnoreCase) || a.nome == "").valor ?? args[0].valor);
+                    // as SQL Server, a database of that name already on the server is not attached over
+                    if (Linhas("SELECT 1 FROM information_schema.schemata WHERE schema_name = " + Tradutor.L(db), new Tradutor(Analisar("SELECT 1"), this), e).Count > 0)
+                        throw new ErroSql(1801, $"Database '{db}' already exists. Choose a different database name.");
                     Exec("CREATE DATABASE IF NOT EXISTS " + Tradutor.Q(db));
                     return (0, saidas);
                 }
