@@ -14095,7 +14095,7 @@ UPDATE [Controle Acesso] SET [Código Funcionário] = @Operador, [Data/Hora] = g
 GO
 INSERT INTO [Lojas] ([Código Loja], [NOME LOJA], [Razão Social], [Estado], [Cidade]) VALUES (1, 'LOJA 1', 'LOJA 1', 'SP', 'SAO PAULO')
 GO
-INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Senha], [Membro de Perfil], [Loja]) VALUES (1, 'ADMINISTRADOR', '', 0, 1)
+INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Senha], [Membro de Perfil], [Loja], [Habilitado], [Estado], [Cidade]) VALUES (1, 'ADMINISTRADOR', '', 0, 1, 1, 'SP', 'SAO PAULO')
 GO
 INSERT INTO [Configurações Balcao] ([Digitacao por Codigo no Touch]) VALUES (0)
 GO
