@@ -2131,9 +2131,9 @@ CREATE TABLE [Contas Financeiras] (
 [DigitoVerificadorAgencia] varchar(100) NULL,
 [NomeFavorecido] varchar(100) NULL,
 [CpfCnpj] varchar(20) NULL,
-[DebitoAutomatico] decimal(18,4) NULL,
+[DebitoAutomatico] bit NULL DEFAULT 0,
 [Codigobanco] int NULL,
-[CodigoConvenio] int NULL,
+[CodigoConvenio] varchar(20) NULL,
 [Descricao] varchar(255) NULL,
 [DigitoConvenio] varchar(100) NULL,
 [DigitoVerificadorContaCorrente] varchar(100) NULL,
@@ -8367,9 +8367,10 @@ AS
 UPDATE [Contas Fechadas] SET [Valor Desconto] = @Valor_Desconto, [ValorDescontoCombo] = @ValorDescontoCombo WHERE [Nº Cupom] = @Nº_Cupom AND [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega]
-@ConfigLojaPadrao decimal(18,4) = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [Contas Financeiras]
+SELECT [Código Conta] AS [CodigoConta], [Nome Conta] AS [NomeConta], [Conta Corrente] AS [ContaCorrente], [DigitoVerificadorContaCorrente] AS [DigitoContaCorrente], [CodigoConvenio] AS [Convenio], [DigitoConvenio], [Codigobanco] AS [CodigoBacen]
+FROM [Contas Financeiras] WHERE [Loja] = @Loja ORDER BY [Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega_Grade]
 @Loja int = NULL
@@ -8378,81 +8379,94 @@ SELECT [Código Conta], [Nome Conta], [Agencia], [DigitoVerificadorAgencia], [No
 FROM [Contas Financeiras] WHERE [Loja] = @Loja ORDER BY [Código Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Delete_Registro]
-@Código_Conta int = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Contas Financeiras] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja
+DELETE FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Financeiras_Filtra_Grade_Numero]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Conta], [Nome Conta], [Agencia], [DigitoVerificadorAgencia], [Nome Agencia], [Conta Corrente], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Limite], [Código Conta] AS [IdContaFinanceira] FROM [Contas Financeiras]
+WHERE [Loja] = @Loja AND ((@Pesquisa = 'Código Conta' AND [Código Conta] = @BuscaRapida) OR (@Pesquisa = 'Limite' AND [Limite] = @BuscaRapida))
+ORDER BY [Código Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Conta], [Nome Conta], [Agencia], [DigitoVerificadorAgencia], [Nome Agencia], [Conta Corrente], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Limite], [Código Conta] AS [IdContaFinanceira] FROM [Contas Financeiras]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Nome Agencia' AND [Nome Agencia] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Nome Conta' AND [Nome Conta] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Agencia' AND [Agencia] = @BuscaRapida)
+  OR (@Pesquisa = 'Conta Corrente' AND [Conta Corrente] = @BuscaRapida))
+ORDER BY [Código Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Inserir_Registro]
-@Nome_Conta varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@p3 varchar(255) = NULL,
+@NomeConta varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
 @Loja int = NULL,
-@Limite varchar(255) = NULL,
-@Nome_Agencia varchar(255) = NULL,
-@CodAgencia varchar(255) = NULL,
-@Conta_Corrente varchar(255) = NULL,
-@Conta_Caixa int = NULL,
-@Código_Conta int = NULL,
-@ckbHabilitado bit = NULL,
-@CodigoConvenio int = NULL,
-@DigitoConvenio varchar(255) = NULL,
-@DigitoVerificadorAgencia varchar(255) = NULL,
-@DigitoVerificadorContaCorrente varchar(255) = NULL,
-@NomeFavorecido varchar(255) = NULL,
-@CpfCnpj varchar(255) = NULL,
-@Codigobanco int = NULL
+@Limite decimal(18,4) = NULL,
+@NomeAgencia varchar(100) = NULL,
+@Agencia varchar(10) = NULL,
+@ContaCorrente varchar(10) = NULL,
+@ContaCaixa bit = NULL,
+@CodigoConta int = NULL,
+@DebitoAutomatico bit = NULL,
+@CodigoConvenio varchar(20) = NULL,
+@DigitoConvenio varchar(100) = NULL,
+@DigitoVerificadorAgencia varchar(100) = NULL,
+@DigitoVerificadorContaCorrente varchar(100) = NULL,
+@NomeFavorecido varchar(100) = NULL,
+@CpfCnpj varchar(20) = NULL,
+@CodigoBanco varchar(20) = NULL
 AS
-INSERT INTO [Contas Financeiras] ([Nome Conta], [Operador], [Loja], [Limite], [Nome Agencia], [Conta Corrente], [Conta Caixa], [Código Conta], [CodigoConvenio], [DigitoConvenio], [DigitoVerificadorAgencia], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Codigobanco]) VALUES (@Nome_Conta, @Operador, @Loja, @Limite, @Nome_Agencia, @Conta_Corrente, @Conta_Caixa, @Código_Conta, @CodigoConvenio, @DigitoConvenio, @DigitoVerificadorAgencia, @DigitoVerificadorContaCorrente, @NomeFavorecido, @CpfCnpj, @Codigobanco)
+INSERT INTO [Contas Financeiras] ([Nome Conta], [Operador], [Data Atualização], [Loja], [Limite], [Nome Agencia], [Agencia], [Conta Corrente], [Conta Caixa], [Código Conta], [DebitoAutomatico], [CodigoConvenio], [DigitoConvenio], [DigitoVerificadorAgencia], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Codigobanco])
+VALUES (@NomeConta, @Operador, @DataAtualizacao, @Loja, @Limite, @NomeAgencia, @Agencia, @ContaCorrente, @ContaCaixa, @CodigoConta, @DebitoAutomatico, NULLIF(@CodigoConvenio, ''), @DigitoConvenio, @DigitoVerificadorAgencia, @DigitoVerificadorContaCorrente, @NomeFavorecido, @CpfCnpj, NULLIF(@CodigoBanco, ''))
 GO
 CREATE PROCEDURE [Contas_Financeiras_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL,
-@Maximo bit = NULL
+@Maximo bit = 0
 AS
-SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Maximo 1: the last account of the store
+IF @Maximo = 1
+SELECT @CodigoConta = MAX([Código Conta]) FROM [Contas Financeiras] WHERE [Loja] = @Loja
+SELECT * FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Financeiras_Update_Registro]
-@Código_Conta int = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL,
-@Nome_Conta varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@p5 varchar(255) = NULL,
-@Limite varchar(255) = NULL,
-@Nome_Agencia varchar(255) = NULL,
-@CodAgencia varchar(255) = NULL,
-@Conta_Corrente varchar(255) = NULL,
-@Conta_Caixa int = NULL,
-@ckbHabilitado bit = NULL,
-@CodigoConvenio int = NULL,
-@DigitoConvenio varchar(255) = NULL,
-@DigitoVerificadorAgencia varchar(255) = NULL,
-@DigitoVerificadorContaCorrente varchar(255) = NULL,
-@NomeFavorecido varchar(255) = NULL,
-@CpfCnpj varchar(255) = NULL,
-@Codigobanco int = NULL
+@NomeConta varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Limite decimal(18,4) = NULL,
+@NomeAgencia varchar(100) = NULL,
+@Agencia varchar(10) = NULL,
+@ContaCorrente varchar(10) = NULL,
+@ContaCaixa bit = NULL,
+@DebitoAutomatico bit = NULL,
+@CodigoConvenio varchar(20) = NULL,
+@DigitoConvenio varchar(100) = NULL,
+@DigitoVerificadorAgencia varchar(100) = NULL,
+@DigitoVerificadorContaCorrente varchar(100) = NULL,
+@NomeFavorecido varchar(100) = NULL,
+@CpfCnpj varchar(20) = NULL,
+@CodigoBanco varchar(20) = NULL
 AS
-UPDATE [Contas Financeiras] SET [Nome Conta] = @Nome_Conta, [Operador] = @Operador, [Limite] = @Limite, [Nome Agencia] = @Nome_Agencia, [Conta Corrente] = @Conta_Corrente, [Conta Caixa] = @Conta_Caixa, [DigitoConvenio] = @DigitoConvenio, [DigitoVerificadorAgencia] = @DigitoVerificadorAgencia, [DigitoVerificadorContaCorrente] = @DigitoVerificadorContaCorrente, [NomeFavorecido] = @NomeFavorecido, [CpfCnpj] = @CpfCnpj WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [CodigoConvenio] = @CodigoConvenio AND [Codigobanco] = @Codigobanco
+UPDATE [Contas Financeiras] SET [Nome Conta] = @NomeConta, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao, [Limite] = @Limite, [Nome Agencia] = @NomeAgencia, [Agencia] = @Agencia, [Conta Corrente] = @ContaCorrente, [Conta Caixa] = @ContaCaixa, [DebitoAutomatico] = @DebitoAutomatico, [CodigoConvenio] = NULLIF(@CodigoConvenio, ''), [DigitoConvenio] = @DigitoConvenio, [DigitoVerificadorAgencia] = @DigitoVerificadorAgencia, [DigitoVerificadorContaCorrente] = @DigitoVerificadorContaCorrente, [NomeFavorecido] = @NomeFavorecido, [CpfCnpj] = @CpfCnpj, [Codigobanco] = NULLIF(@CodigoBanco, '')
+WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Financeiras_Verifica_Codigo_Existente]
-@Código_Conta int = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas Financeiras] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Conta] FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_Credores]
 @TextoNulo varchar(255) = NULL
@@ -8640,9 +8654,10 @@ AS
 SELECT * FROM [Contas Fechadas] WHERE [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [ContasFinanceiras_Carrega_BancosBacen]
-@p1 decimal(18,4) = NULL
+@Codigo int = 0
 AS
-SELECT * FROM [Contas Financeiras]
+-- @Codigo 0: every bank
+SELECT [Codigo], [Descricao] FROM [BancosBacen] WHERE ISNULL(@Codigo, 0) = 0 OR [Codigo] = @Codigo ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Controle_Tablita_Carrega_Grade_Funcionario]
 AS
