@@ -4253,26 +4253,26 @@ CREATE TABLE [NFCeNaoProcessada] (
 )
 GO
 CREATE TABLE [NFe] (
-[ImpressaoRetratoDanfe] varchar(100) NULL,
-[Homologacao] varchar(100) NULL,
+[ImpressaoRetratoDanfe] bit NULL DEFAULT 0,
+[Homologacao] bit NULL DEFAULT 0,
 [VersaoEmissor] varchar(10) NULL,
 [VersaoLayout] varchar(10) NULL,
 [NaturezaOp] varchar(100) NULL,
 [VENDA] varchar(100) NULL,
-[AssinarXMLNFe] text NULL,
+[AssinarXMLNFe] bit NULL DEFAULT 0,
 [CaminhoRetorno] varchar(255) NULL,
 [CaminhoBackup] varchar(255) NULL,
 [CaminhoErro] varchar(255) NULL,
-[Homologacao_NFCe] varchar(100) NULL,
-[AssinarXML_NFCe] text NULL,
-[ProcessamentoSincrono_NFCe] varchar(100) NULL,
-[IndicadorPresencialDomicilioTelaEnrtega_NFCe] varchar(100) NULL,
-[ValidarNCM_NFCe] varchar(100) NULL,
-[SincronizarRelogio_NFCe] varchar(100) NULL,
+[Homologacao_NFCe] bit NULL DEFAULT 0,
+[AssinarXML_NFCe] bit NULL DEFAULT 0,
+[ProcessamentoSincrono_NFCe] bit NULL DEFAULT 0,
+[IndicadorPresencialDomicilioTelaEnrtega_NFCe] bit NULL DEFAULT 0,
+[ValidarNCM_NFCe] bit NULL DEFAULT 0,
+[SincronizarRelogio_NFCe] bit NULL DEFAULT 0,
 [NumeroSerie_NFCe] int NULL,
 [URL_Servico_FM_NFCe] varchar(255) NULL,
-[ApresentarTextoLeiOlhoNoImposto_NFe] varchar(255) NULL,
-[ApresentarTextoLeiOlhoNoImposto_NFCe] varchar(255) NULL,
+[ApresentarTextoLeiOlhoNoImposto_NFe] bit NULL DEFAULT 0,
+[ApresentarTextoLeiOlhoNoImposto_NFCe] bit NULL DEFAULT 0,
 [NumeroNotaAtual_NFCe] int NULL,
 [Serie] varchar(50) NULL,
 [NomeCertificado] varchar(100) NULL,
@@ -14114,7 +14114,7 @@ INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Senha
 GO
 INSERT INTO [Configurações Balcao] ([Digitacao por Codigo no Touch]) VALUES (0)
 GO
-INSERT INTO [NFe] ([ValidarNCM_NFCe], [Homologacao_NFCe], [AssinarXML_NFCe], [ProcessamentoSincrono_NFCe], [Loja]) VALUES ('False', 'True', 'False', 'False', 1)
+INSERT INTO [NFe] ([ValidarNCM_NFCe], [Homologacao_NFCe], [AssinarXML_NFCe], [ProcessamentoSincrono_NFCe], [Loja]) VALUES (0, 1, 0, 0, 1)
 GO
 INSERT INTO [ImpressorasCodigos] ([Código Impressora], [Modelo Impressora], [Expandido], [Normal], [Corte Total], [Corte Parcial], [Centralizado], [CentralizadoFim], [Negrito], [NegritoFim], [ExpandidoFim]) VALUES (1, 'MECAF 402', '', '', 0, '', '', '', '', '', '')
 GO

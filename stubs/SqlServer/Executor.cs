@@ -366,6 +366,7 @@ class Executor : IDisposable
             int k = i;
             if (tipo == typeof(ulong) || tipo == typeof(uint)) tipo = typeof(long);
             if (tr.Forcados.TryGetValue(d.ColumnName, out var forcado)) { tipo = forcado; calculada = false; }
+            else if (tr.ForcadosBit.TryGetValue(d.ColumnName, out var bit) && bit()) { tipo = typeof(bool); calculada = false; }
             if (calculada && (tipo == typeof(long) || tipo == typeof(decimal) && (d.NumericScale ?? 0) == 0)
                 && rows.All(x => x[k] is DBNull || Convert.ToDecimal(x[k]) is var n && n == Math.Truncate(n) && n >= int.MinValue && n <= int.MaxValue))
                 tipo = typeof(int);

@@ -21,10 +21,15 @@ class Tradutor : TSqlFragmentVisitor
     /// <summary>Result columns whose T-SQL type MariaDB cannot give (CAST(x AS bit)), by name.</summary>
     public readonly Dictionary<string, Type> Forcados = new(StringComparer.OrdinalIgnoreCase);
 
+    /// <summary>Result columns that are ISNULL(bit column, ...): bit in SQL Server, a number in MariaDB; known once the query's tables are.</summary>
+    public readonly Dictionary<string, Func<bool>> ForcadosBit = new(StringComparer.OrdinalIgnoreCase);
+
     void Forcar(string coluna, ScalarExpression e)
     {
         var tipo = e switch { CastCall c => c.DataType, ConvertCall c => c.DataType, _ => null };
         if (tipo != null && Tipos.Nome(tipo) == "bit") Forcados[coluna] = typeof(bool);
+        if (e is FunctionCall f && f.FunctionName.Value.Equals("ISNULL", StringComparison.OrdinalIgnoreCase) && f.Parameters.Count == 2 && f.Parameters[0] is ColumnReferenceExpression c0)
+            ForcadosBit[coluna] = () => TipoMariaColuna(c0) is "tinyint(1)" or "bit(1)";
     }
 
     public Tradutor(TSqlFragment raiz, Executor ex)
@@ -251,15 +256,18 @@ class Tradutor : TSqlFragmentVisitor
     public char TipoVariavel(string nome) => ex.TipoVariavel(nome);
     public bool TemporariaExiste(string nome) => ex.Temporarias.Contains(nome);
 
-    public char TipoColuna(ColumnReferenceExpression c)
+    public char TipoColuna(ColumnReferenceExpression c) => Tipos.TipoMaria(TipoMariaColuna(c) is var t && t != "" ? t : "?");
+
+    /// <summary>MariaDB type of a column reference (as SHOW COLUMNS gives it), "" when unknown.</summary>
+    public string TipoMariaColuna(ColumnReferenceExpression c)
     {
         var ids = c.MultiPartIdentifier?.Identifiers;
-        if (ids == null) return '?';
+        if (ids == null) return "";
         string col = ids[^1].Value;
         IEnumerable<string> tabelas = ids.Count >= 2 && Apelidos.TryGetValue(ids[^2].Value, out var tb) ? new[] { tb } : Apelidos.Values.Distinct();
         foreach (var t in tabelas)
-            if (ex.Colunas(t).TryGetValue(col, out var tipo)) return Tipos.TipoMaria(tipo);
-        return '?';
+            if (ex.Colunas(t).TryGetValue(col, out var tipo)) return tipo;
+        return "";
     }
 
     public override void Visit(ConvertCall c) => Regra(c, () => Converter(c.DataType, T(c.Parameter), c.Style, Tipos.De(c.Parameter, this)));
