@@ -10551,61 +10551,61 @@ SELECT [CodigoIntegracao], [NomeIntegracao], [Comissao], [TipoComissao], [GerarC
 FROM [IntegracaoPedidosOnline] WHERE [Loja] = @Loja ORDER BY [CodigoIntegracao]
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Delete_Registro]
-@Codigo decimal(18,4) = NULL,
+@CodigoIntegracao int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [IntegracaoPedidosOnline] WHERE [Loja] = @Loja
+DELETE FROM [IntegracaoPedidosOnline] WHERE [CodigoIntegracao] = @CodigoIntegracao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(100) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [IntegracaoPedidosOnline] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [CodigoIntegracao], [NomeIntegracao], [Comissao], [TipoComissao], [GerarContasAPagar], [DiaMesFechamentoFatura], [DiaMesVencimento] FROM [IntegracaoPedidosOnline]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Código' AND [CodigoIntegracao] = @BuscaRapida)
+  OR (@Pesquisa = 'Nome Integração' AND [NomeIntegracao] LIKE '%' + @BuscaRapida + '%')
+  OR (@Pesquisa = 'Dia Fechamento' AND [DiaMesFechamentoFatura] = @BuscaRapida)
+  OR (@Pesquisa = 'Dia Vencimento' AND [DiaMesVencimento] = @BuscaRapida))
+ORDER BY [CodigoIntegracao]
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Inserir_Registro]
-@Codigo decimal(18,4) = NULL,
-@NomeIntegracao varchar(255) = NULL,
+@CodigoIntegracao int = NULL,
+@NomeIntegracao varchar(100) = NULL,
 @GerarContasAPagar bit = NULL,
-@TipoComissao varchar(255) = NULL,
+@TipoComissao varchar(20) = NULL,
 @Comissao decimal(18,4) = NULL,
 @DiaMesFechamentoFatura int = NULL,
 @DiaMesVencimento int = NULL,
-@null varchar(255) = NULL,
-@null2 varchar(255) = NULL,
-@null3 varchar(255) = NULL,
-@null4 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL
 AS
-INSERT INTO [IntegracaoPedidosOnline] ([NomeIntegracao], [GerarContasAPagar], [TipoComissao], [Comissao], [DiaMesFechamentoFatura], [DiaMesVencimento], [Operador], [Loja]) VALUES (@NomeIntegracao, @GerarContasAPagar, @TipoComissao, @Comissao, @DiaMesFechamentoFatura, @DiaMesVencimento, @Operador, @Loja)
+INSERT INTO [IntegracaoPedidosOnline] ([CodigoIntegracao], [NomeIntegracao], [GerarContasAPagar], [TipoComissao], [Comissao], [DiaMesFechamentoFatura], [DiaMesVencimento], [Operador], [DataAtualizacao], [Loja], [Plano Contas 1], [Plano Contas 2])
+VALUES (@CodigoIntegracao, @NomeIntegracao, @GerarContasAPagar, @TipoComissao, @Comissao, @DiaMesFechamentoFatura, @DiaMesVencimento, @Operador, GETDATE(), @Loja, @PlanoContas1, @PlanoContas2)
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL,
+@CodigoIntegracao int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [IntegracaoPedidosOnline] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [IntegracaoPedidosOnline] WHERE [CodigoIntegracao] = @CodigoIntegracao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Update_Registro]
-@Codigo decimal(18,4) = NULL,
-@NomeIntegracao varchar(255) = NULL,
+@CodigoIntegracao int = NULL,
+@NomeIntegracao varchar(100) = NULL,
 @GerarContasAPagar bit = NULL,
-@TipoComissao varchar(255) = NULL,
+@TipoComissao varchar(20) = NULL,
 @Comissao decimal(18,4) = NULL,
 @DiaMesFechamentoFatura int = NULL,
 @DiaMesVencimento int = NULL,
-@null varchar(255) = NULL,
-@null2 varchar(255) = NULL,
-@null3 varchar(255) = NULL,
-@null4 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL
 AS
-UPDATE [IntegracaoPedidosOnline] SET [NomeIntegracao] = @NomeIntegracao, [GerarContasAPagar] = @GerarContasAPagar, [TipoComissao] = @TipoComissao, [Comissao] = @Comissao, [DiaMesFechamentoFatura] = @DiaMesFechamentoFatura, [DiaMesVencimento] = @DiaMesVencimento, [Operador] = @Operador WHERE [Loja] = @Loja
+UPDATE [IntegracaoPedidosOnline] SET [NomeIntegracao] = @NomeIntegracao, [GerarContasAPagar] = @GerarContasAPagar, [TipoComissao] = @TipoComissao, [Comissao] = @Comissao, [DiaMesFechamentoFatura] = @DiaMesFechamentoFatura, [DiaMesVencimento] = @DiaMesVencimento, [Operador] = @Operador, [DataAtualizacao] = GETDATE(), [Plano Contas 1] = @PlanoContas1, [Plano Contas 2] = @PlanoContas2
+WHERE [CodigoIntegracao] = @CodigoIntegracao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Inventario_Fechamento_Carrega_Grade]
 AS
