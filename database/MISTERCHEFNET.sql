@@ -2983,7 +2983,9 @@ CREATE TABLE [Estoque Cadastro] (
 [Quantidade Contada] decimal(18,4) NULL,
 [SubGrupo] varchar(100) NULL,
 [Unidade] varchar(100) NULL,
-[Valor] decimal(18,4) NULL
+[Valor] decimal(18,4) NULL,
+[Operador] varchar(100) NULL,
+[Data Atualização] datetime NULL
 )
 GO
 CREATE TABLE [EstoqueCOFINS] (
@@ -9162,55 +9164,65 @@ AS
 SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro] WHERE [Loja] = @Loja ORDER BY [Código Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Deleta_Produto]
-@Código_Produto float = NULL,
-@GetRowCellDisplayText varchar(255) = NULL,
+@CodigoProduto float = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Estoque Auxiliar] WHERE [Código Produto] = @Código_Produto AND [Loja] = @Loja
+DELETE FROM [Estoque Auxiliar] WHERE [Código Produto] = @CodigoProduto AND [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Delete_Registro]
-@Código_Estoque decimal(18,4) = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Estoque Auxiliar] WHERE [Código Estoque] = @Código_Estoque AND [Loja] = @Loja
+DELETE FROM [Estoque Auxiliar] WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
+DELETE FROM [Estoque Cadastro] WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Filtra_Grade_Numero]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque Auxiliar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the only numeric criterion is the stock's code)
+SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro] WHERE [Loja] = @Loja AND [Código Estoque] = @BuscaRapida ORDER BY [Código Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque Auxiliar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the only text criterion is Nome Estoque)
+SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro]
+WHERE [Loja] = @Loja AND [Nome Estoque] LIKE @BuscaRapida
+ORDER BY [Código Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Inserir_Registro]
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Nome_Estoque varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NomeEstoque varchar(100) = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Estoque Auxiliar] ([Data Atualização], [Operador], [Nome Estoque], [Loja]) VALUES (@Data_Atualização, @Operador, @Nome_Estoque, @Loja)
+DECLARE @CodigoEstoque decimal(18,4)
+SELECT @CodigoEstoque = ISNULL(MAX([Código Estoque]), 0) + 1 FROM [Estoque Cadastro] WHERE [Loja] = @Loja
+INSERT INTO [Estoque Cadastro] ([Código Estoque], [Nome Estoque], [Loja], [Operador], [Data Atualização]) VALUES (@CodigoEstoque, @NomeEstoque, @Loja, @Operador, @DataAtualizacao)
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Seleciona_Registro]
-@Código int = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL,
-@Maximo bit = NULL
+@Maximo bit = 0
 AS
-SELECT * FROM [Estoque Auxiliar] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- @Maximo 1: the last stock saved in the store
+IF @Maximo = 1
+SELECT @CodigoEstoque = MAX([Código Estoque]) FROM [Estoque Cadastro] WHERE [Loja] = @Loja
+SELECT * FROM [Estoque Cadastro] WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Update_Registro]
-@Código_Estoque decimal(18,4) = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Nome_Estoque varchar(255) = NULL
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NomeEstoque varchar(100) = NULL
 AS
-UPDATE [Estoque Auxiliar] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Nome Estoque] = @Nome_Estoque WHERE [Código Estoque] = @Código_Estoque AND [Loja] = @Loja
+UPDATE [Estoque Cadastro] SET [Nome Estoque] = @NomeEstoque, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Baixa_Estoque]
 @COD_PROD varchar(255) = NULL,
