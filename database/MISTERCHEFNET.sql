@@ -3400,6 +3400,7 @@ CREATE TABLE [Grupo Subgrupo] (
 [Data Atualização] datetime NULL,
 [Operador] varchar(100) NULL,
 [CodigoFase] int NULL,
+[GUID] varchar(50) NULL,
 CONSTRAINT [PK_Grupo Subgrupo] PRIMARY KEY ([Código], [Loja])
 )
 GO
@@ -10446,57 +10447,63 @@ SELECT [Código], [Grupo], [Descrição], [Operador], [Exibir na Venda], [Pedido
 FROM [Grupo Subgrupo] WHERE [Loja] = @Loja ORDER BY [Grupo], [Ordem], [Descrição]
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Delete_Registro]
-@Código int = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Grupo Subgrupo] WHERE [Código] = @Código
+DELETE FROM [Grupo Subgrupo] WHERE [Código] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Grupo Subgrupo]
+SELECT [Código], [Grupo], [Descrição], [Operador], [Exibir na Venda], [Pedido Completo], [Ordem]
+FROM [Grupo Subgrupo]
+WHERE [Loja] = @Loja AND ((@Pesquisa = 'Descrição' AND [Descrição] LIKE @BuscaRapida) OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida))
+ORDER BY [Grupo], [Ordem], [Descrição]
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Inserir_Registro]
-@stringSQLInsert varchar(255) = NULL,
-@FERRAMENTAS varchar(255) = NULL,
-@tabelaConsulta varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@C_Texto varchar(255) = NULL,
-@NewGuid varchar(255) = NULL,
-@tabelaConsulta2 varchar(255) = NULL,
-@p8 varchar(255) = NULL,
-@p9 bit = NULL,
-@p10 decimal(18,4) = NULL,
-@p11 bit = NULL
+@Descricao varchar(255) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Tipo varchar(100) = NULL,
+@GUID varchar(50) = NULL,
+@Loja int = NULL,
+@ExibirNaVenda bit = NULL,
+@Ordem int = NULL,
+@PedidoCompleto bit = NULL,
+@CodigoFase varchar(20) = NULL
 AS
-INSERT INTO [Grupo Subgrupo] ([Data Atualização]) VALUES (@Data_Atualização)
+-- @Tipo: GRUPO or SUBGRUPO, kept in [Grupo]
+INSERT INTO [Grupo Subgrupo] ([Descrição], [Operador], [Data Atualização], [Grupo], [GUID], [Loja], [Exibir na Venda], [Ordem], [Pedido Completo], [CodigoFase])
+VALUES (@Descricao, @Operador, @DataAtualizacao, @Tipo, @GUID, @Loja, @ExibirNaVenda, @Ordem, @PedidoCompleto, NULLIF(@CodigoFase, ''))
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Seleciona_Registro]
-@Código int = NULL,
+@Codigo int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Grupo Subgrupo] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Grupo Subgrupo] WHERE [Código] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Seleciona_Registro_GUID]
-@Código int = NULL,
+@GUID varchar(50) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Grupo Subgrupo] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Grupo Subgrupo] WHERE [GUID] = @GUID AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Update_Registro]
-@Descrição varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Grupo varchar(255) = NULL,
-@SUBGRUPO varchar(255) = NULL,
-@Código int = NULL,
+@Descricao varchar(255) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Tipo varchar(100) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL,
-@Exibir bit = NULL,
+@ExibirNaVenda bit = NULL,
 @Ordem int = NULL,
-@Pedido_Completo bit = NULL,
-@CodigoFase int = NULL
+@PedidoCompleto bit = NULL,
+@CodigoFase varchar(20) = NULL
 AS
-UPDATE [Grupo Subgrupo] SET [Descrição] = @Descrição, [Operador] = @Operador, [Data Atualização] = @Data_Atualização, [Grupo] = @Grupo, [Ordem] = @Ordem, [Pedido Completo] = @Pedido_Completo WHERE [Código] = @Código AND [Loja] = @Loja AND [CodigoFase] = @CodigoFase
+UPDATE [Grupo Subgrupo] SET [Descrição] = @Descricao, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao, [Grupo] = @Tipo, [Exibir na Venda] = @ExibirNaVenda, [Ordem] = @Ordem, [Pedido Completo] = @PedidoCompleto, [CodigoFase] = NULLIF(@CodigoFase, '')
+WHERE [Código] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Imprime_Monitor_Insert]
 @item_Codigo int = NULL,
@@ -12771,7 +12778,7 @@ GO
 CREATE PROCEDURE [Produtos_Carrega_Grupos]
 @Loja int = NULL
 AS
-SELECT DISTINCT [Grupo] FROM [Grupo Subgrupo] WHERE [Loja] = @Loja AND [Grupo] IS NOT NULL ORDER BY [Grupo]
+SELECT [Descrição] AS [Grupo], [Código] FROM [Grupo Subgrupo] WHERE [Loja] = @Loja AND [Grupo] = 'GRUPO' ORDER BY [Descrição]
 GO
 CREATE PROCEDURE [Produtos_Carrega_IndicadorExigibilidadeISS]
 @Codigo varchar(20) = '0'
@@ -12810,11 +12817,11 @@ SELECT [NCM], [DESCRICAO] FROM [NCM] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR 
 GO
 CREATE PROCEDURE [Produtos_Carrega_Subgrupos]
 @Loja int = NULL,
-@Grupo varchar(100) = ''
+@Subgrupo varchar(255) = ''
 AS
--- @Grupo '': the subgroups of every group
-SELECT [Descrição] AS [Subgrupo], [Grupo], [Código] FROM [Grupo Subgrupo]
-WHERE [Loja] = @Loja AND (ISNULL(@Grupo, '') = '' OR [Grupo] = @Grupo)
+-- @Subgrupo '': every subgroup of the store
+SELECT [Descrição] AS [Subgrupo], [Código] FROM [Grupo Subgrupo]
+WHERE [Loja] = @Loja AND [Grupo] = 'SUBGRUPO' AND (ISNULL(@Subgrupo, '') = '' OR [Descrição] = @Subgrupo)
 ORDER BY [Descrição]
 GO
 CREATE PROCEDURE [Produtos_Delete_Registro]
