@@ -2075,7 +2075,10 @@ CREATE TABLE [Contas a Pagar] (
 [Subserie NF] varchar(100) NULL,
 [UF] varchar(2) NULL,
 [Valor ICMS] decimal(18,4) NULL,
-[Valor Pagamento] decimal(18,4) NULL
+[Valor Pagamento] decimal(18,4) NULL,
+[Operador Delete] varchar(100) NULL,
+[Data Delete] datetime NULL,
+[Motivo Delete] varchar(255) NULL
 )
 GO
 CREATE TABLE [Contas Canceladas] (
@@ -6567,9 +6570,13 @@ AS
 SELECT [Nome Caixa], [Numero Caixa], [Data Caixa], [Em Processo], [Loja] FROM [Caixas em Uso] ORDER BY [Numero Caixa]
 GO
 CREATE PROCEDURE [Carrega_CFOP]
-@p1 decimal(18,4) = NULL
+@Interestadual bit = 0,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [CFOP]
+-- @Interestadual 1: the interstate CFOP of each operation; @Filtro: text the CFOP's name contains
+SELECT CASE WHEN @Interestadual = 1 THEN [CodigoCFOPInterestadual] ELSE [Código CFOP] END AS [Código CFOP], [Nome CFOP]
+FROM [CFOP] WHERE (@Interestadual = 0 OR [CodigoCFOPInterestadual] IS NOT NULL) AND (ISNULL(@Filtro, '') = '' OR [Nome CFOP] LIKE '%' + @Filtro + '%')
+ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Cartoes_Credito_Carrega_Grade]
 @Loja int = NULL
@@ -6748,14 +6755,17 @@ WHERE (( ISNULL(@LojaPesquisa, 0) = 0 AND (ISNULL(@ListaLojas, '') = '' OR CHARI
 ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Tipo]
-@Loja int = NULL
+@Loja int = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT DISTINCT [TipoCliente] AS [Tipo Cliente] FROM [Clientes] WHERE [Loja] = @Loja AND [TipoCliente] IS NOT NULL AND (ISNULL(@Filtro, '') = '' OR CAST([TipoCliente] AS varchar(20)) LIKE '%' + @Filtro + '%') ORDER BY [TipoCliente]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Tipo_Rua]
-@p1 decimal(18,4) = NULL
+@Tipo int = 0,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Clientes]
+-- @Tipo 0: every street type
+SELECT DISTINCT [TIPO] AS [Tipo] FROM [Cadastro Ruas] WHERE [TIPO] IS NOT NULL AND (ISNULL(@Tipo, 0) = 0 OR [TIPO] = @Tipo) AND (ISNULL(@Filtro, '') = '' OR CAST([TIPO] AS varchar(20)) LIKE '%' + @Filtro + '%') ORDER BY [TIPO]
 GO
 CREATE PROCEDURE [Clientes_Delete_Registro]
 @Codigo int = NULL,
@@ -8370,10 +8380,11 @@ AS
 UPDATE [Contas Fechadas] SET [Valor Desconto] = @Valor_Desconto, [ValorDescontoCombo] = @ValorDescontoCombo WHERE [Nº Cupom] = @Nº_Cupom AND [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega]
-@Loja int = NULL
+@Loja int = NULL,
+@Filtro varchar(255) = ''
 AS
 SELECT [Código Conta] AS [CodigoConta], [Nome Conta] AS [NomeConta], [Conta Corrente] AS [ContaCorrente], [DigitoVerificadorContaCorrente] AS [DigitoContaCorrente], [CodigoConvenio] AS [Convenio], [DigitoConvenio], [Codigobanco] AS [CodigoBacen]
-FROM [Contas Financeiras] WHERE [Loja] = @Loja ORDER BY [Nome Conta]
+FROM [Contas Financeiras] WHERE [Loja] = @Loja AND (ISNULL(@Filtro, '') = '' OR [Nome Conta] LIKE '%' + @Filtro + '%') ORDER BY [Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega_Grade]
 @Loja int = NULL
@@ -8472,9 +8483,12 @@ AS
 SELECT [Código Conta] FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_Credores]
-@TextoNulo varchar(255) = NULL
+@TipoLista varchar(20) = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Contas a Pagar]
+-- unused: @TipoLista (the screens always send 'TextoNulo')
+SELECT [Nome Fornecedor] AS [Credor], [Código Fornecedor] AS [Código], [CGC] AS [CNPJ], [Inscrição Estadual] AS [Inscrição], [Estado], [DDD], [Telefone], [Contato], [Plano de Contas], [Plano de Contas 2]
+FROM [Fornecedores] WHERE (ISNULL(@Filtro, '') = '' OR [Nome Fornecedor] LIKE '%' + @Filtro + '%') ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_Grade]
 @Loja int = NULL
@@ -8483,19 +8497,27 @@ SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histór
 FROM [Contas a Pagar] WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_1]
-@TextoNulo varchar(255) = NULL
+@TipoLista varchar(20) = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Contas a Pagar]
+-- unused: @TipoLista (the screens always send 'TextoNulo')
+SELECT [Nome Conta] AS [Plano de Contas 1], [Código Conta], [Grupo DRE] FROM [Plano de Contas] WHERE [Número Plano] = 1 AND (ISNULL(@Filtro, '') = '' OR [Nome Conta] LIKE '%' + @Filtro + '%') ORDER BY [Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_2]
-@TextoNulo varchar(255) = NULL
+@TipoLista varchar(20) = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Contas a Pagar]
+-- unused: @TipoLista (the screens always send 'TextoNulo')
+SELECT P2.[Nome Conta] AS [Plano 2], P1.[Nome Conta] AS [Plano 1], P2.[Código Conta] FROM [Plano de Contas] P2 LEFT JOIN [Plano de Contas] P1 ON P1.[Código Conta] = P2.[Plano 1]
+WHERE P2.[Número Plano] = 2 AND (ISNULL(@Filtro, '') = '' OR P2.[Nome Conta] LIKE '%' + @Filtro + '%') ORDER BY P1.[Nome Conta], P2.[Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_2_de_plano1]
-@TextoNulo varchar(255) = NULL
+@TipoLista varchar(20) = NULL,
+@Plano1 varchar(255) = NULL
 AS
-SELECT * FROM [Contas a Pagar]
+-- unused: @TipoLista (the screens always send 'TextoNulo')
+SELECT P2.[Nome Conta] AS [Plano 2], P1.[Nome Conta] AS [Plano 1], P2.[Código Conta] FROM [Plano de Contas] P2 INNER JOIN [Plano de Contas] P1 ON P1.[Código Conta] = P2.[Plano 1]
+WHERE P2.[Número Plano] = 2 AND P1.[Nome Conta] = @Plano1 ORDER BY P2.[Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Pagar_Delete_Registro]
 @N_Controle datetime = NULL,
@@ -8657,10 +8679,11 @@ AS
 SELECT * FROM [Contas Fechadas] WHERE [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [ContasFinanceiras_Carrega_BancosBacen]
-@Codigo int = 0
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: every bank
-SELECT [Codigo], [Descricao] FROM [BancosBacen] WHERE ISNULL(@Codigo, 0) = 0 OR [Codigo] = @Codigo ORDER BY [Codigo]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Codigo], [Descricao] FROM [BancosBacen] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Descricao] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Controle_Tablita_Carrega_Grade_Funcionario]
 AS
@@ -10720,9 +10743,11 @@ AS
 DELETE FROM [Contas Fechadas]
 GO
 CREATE PROCEDURE [Lista_Classificacao_Pontos_Franquia]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Pontos Franquia]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto] FROM [Motivos Pontos Franquia] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código Motivo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome Motivo] LIKE '%' + @Filtro + '%') ORDER BY [Código Motivo]
 GO
 CREATE PROCEDURE [Livro_Caixa_Carrega_Grade]
 @NomeConta decimal(18,4) = NULL,
@@ -11056,10 +11081,11 @@ AS
 SELECT * FROM [Lojas] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [Lojas_Seleciona_Ambiente]
-@CodigoLoja int = 0
+@CodigoLoja int = 0,
+@Filtro varchar(255) = ''
 AS
 -- @CodigoLoja 0: the environments of every store
-SELECT DISTINCT [Ambiente] FROM [Lojas] WHERE [Ambiente] IS NOT NULL AND (ISNULL(@CodigoLoja, 0) = 0 OR [Código Loja] = @CodigoLoja) ORDER BY [Ambiente]
+SELECT DISTINCT [Ambiente] FROM [Lojas] WHERE [Ambiente] IS NOT NULL AND (ISNULL(@CodigoLoja, 0) = 0 OR [Código Loja] = @CodigoLoja) AND (ISNULL(@Filtro, '') = '' OR [Ambiente] LIKE '%' + @Filtro + '%') ORDER BY [Ambiente]
 GO
 CREATE PROCEDURE [Lojas_Seleciona_Registro]
 @CodigoLoja int = NULL
@@ -12703,65 +12729,74 @@ AS
 SELECT * FROM [ProdutoHappyHour]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('5', '6', '7') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) ORDER BY [Código CFOP]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('5', '6', '7') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CFOP] LIKE '%' + @Filtro + '%') ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP_ENTRADA]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('1', '2', '3') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) ORDER BY [Código CFOP]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('1', '2', '3') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CFOP] LIKE '%' + @Filtro + '%') ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP_ENTRADA_MERC]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT(REPLACE([Código CFOP], '.', ''), 2) IN ('11', '21', '31') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) ORDER BY [Código CFOP]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT(REPLACE([Código CFOP], '.', ''), 2) IN ('11', '21', '31') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CFOP] LIKE '%' + @Filtro + '%') ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CodServicoAbrasf]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Codigo], [DESCRICAO] FROM [CodServicoAbrasf] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) ORDER BY [Codigo]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Codigo], [DESCRICAO] FROM [CodServicoAbrasf] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST]
 @Codigo varchar(20) = '0',
-@CSOSN bit = 0
+@CSOSN bit = 0,
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list; @CSOSN 1: the CSOSN codes, 0: the CST codes
+-- @Codigo 0: the whole list; @CSOSN 1: the CSOSN codes, 0: the CST codes; @Filtro: text the name contains
 SELECT [Código CST], [Nome CST] FROM [CST]
-WHERE ISNULL([CSOSN_Entrada], 0) = @CSOSN AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo)
+WHERE ISNULL([CSOSN_Entrada], 0) = @CSOSN AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%')
 ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_COFINS_ENTRADA]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CST], [Nome CST] FROM [CST COFINS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CST], [Nome CST] FROM [CST COFINS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_CONFIS]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CST], [Nome CST] FROM [CST COFINS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CST], [Nome CST] FROM [CST COFINS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CST], [Nome CST] FROM [CST PIS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CST], [Nome CST] FROM [CST PIS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS_COFINS_NFE]
 AS
 SELECT * FROM [Produto]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS_ENTRADA]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CST], [Nome CST] FROM [CST PIS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CST], [Nome CST] FROM [CST PIS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Estoque_Auxiliar]
 @Produto varchar(255) = NULL,
@@ -12776,52 +12811,59 @@ SELECT [Código Produto], [Nome Produto], [Grupo], [Subgrupo], [Quantidade Estoq
 FROM [Estoque] WHERE [Loja] = @Loja ORDER BY [Código Produto]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Grupos]
-@Loja int = NULL
+@Loja int = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT [Descrição] AS [Grupo], [Código] FROM [Grupo Subgrupo] WHERE [Loja] = @Loja AND [Grupo] = 'GRUPO' ORDER BY [Descrição]
+SELECT [Descrição] AS [Grupo], [Código] FROM [Grupo Subgrupo] WHERE [Loja] = @Loja AND [Grupo] = 'GRUPO' AND (ISNULL(@Filtro, '') = '' OR [Descrição] LIKE '%' + @Filtro + '%') ORDER BY [Descrição]
 GO
 CREATE PROCEDURE [Produtos_Carrega_IndicadorExigibilidadeISS]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Codigo], [DESCRICAO] FROM [IndicadorExigibilidadeISS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) ORDER BY [Codigo]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Codigo], [DESCRICAO] FROM [IndicadorExigibilidadeISS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Lojas]
 @QuantidadeLojasLicenca int = NULL,
 @Multilojas bit = NULL,
-@CodigoOperador int = NULL
+@CodigoOperador int = NULL,
+@Filtro varchar(255) = ''
 AS
 SELECT L.[Código Loja], L.[NOME LOJA] AS [Nome Loja], L.[Cidade], L.[Estado], L.[DDD], L.[Telefone]
 FROM [Lojas] L
-WHERE (@Multilojas = 1 AND (SELECT COUNT(*) FROM [Lojas] A WHERE A.[Código Loja] < L.[Código Loja]) < @QuantidadeLojasLicenca)
-OR (ISNULL(@Multilojas, 0) = 0 AND L.[Código Loja] IN (SELECT F.[Loja] FROM [Funcionários] F WHERE F.[Código Funcionário] = @CodigoOperador))
+WHERE ((@Multilojas = 1 AND (SELECT COUNT(*) FROM [Lojas] A WHERE A.[Código Loja] < L.[Código Loja]) < @QuantidadeLojasLicenca)
+   OR (ISNULL(@Multilojas, 0) = 0 AND L.[Código Loja] IN (SELECT F.[Loja] FROM [Funcionários] F WHERE F.[Código Funcionário] = @CodigoOperador)))
+AND (ISNULL(@Filtro, '') = '' OR L.[NOME LOJA] LIKE '%' + @Filtro + '%')
 ORDER BY L.[Código Loja]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NaturezaOperacaoISSQN]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Codigo], [DESCRICAO] FROM [NaturezaOperacaoISSQN] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) ORDER BY [Codigo]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Codigo], [DESCRICAO] FROM [NaturezaOperacaoISSQN] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NaturezaReceita]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [CodigoNatureza], [DESCRICAO], [CstPisCofins], [TabelaSpedContribuicoes] FROM [NaturezaReceita] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [CodigoNatureza] = @Codigo) ORDER BY [CodigoNatureza]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [CodigoNatureza], [DESCRICAO], [CstPisCofins], [TabelaSpedContribuicoes] FROM [NaturezaReceita] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [CodigoNatureza] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [CodigoNatureza]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NCM]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [NCM], [DESCRICAO] FROM [NCM] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [NCM] = @Codigo) ORDER BY [NCM]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [NCM], [DESCRICAO] FROM [NCM] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [NCM] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [NCM]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Subgrupos]
 @Loja int = NULL,
-@Subgrupo varchar(255) = ''
+@Filtro varchar(255) = ''
 AS
--- @Subgrupo '': every subgroup of the store
+-- @Filtro: text the subgroup's name contains ('' every subgroup of the store)
 SELECT [Descrição] AS [Subgrupo], [Código] FROM [Grupo Subgrupo]
-WHERE [Loja] = @Loja AND [Grupo] = 'SUBGRUPO' AND (ISNULL(@Subgrupo, '') = '' OR [Descrição] = @Subgrupo)
+WHERE [Loja] = @Loja AND [Grupo] = 'SUBGRUPO' AND (ISNULL(@Filtro, '') = '' OR [Descrição] LIKE '%' + @Filtro + '%')
 ORDER BY [Descrição]
 GO
 CREATE PROCEDURE [Produtos_Delete_Registro]
@@ -13608,10 +13650,10 @@ UPDATE [Tickets] SET [Nome Ticket] = @NomeTicket, [Data Atualização] = @DataAt
 WHERE [Código Ticket] = @CodigoTicket AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [TimesFutebol_CarregaGrade]
-@p1 varchar(255) = NULL,
-@p2 varchar(255) = NULL
+@Loja int = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [TimesFutebol]
+SELECT [NomeTime], [Operador], [DataAtualizacao] FROM [TimesFutebol] WHERE [Código Loja] = @Loja AND (ISNULL(@Filtro, '') = '' OR [NomeTime] LIKE '%' + @Filtro + '%') ORDER BY [NomeTime]
 GO
 CREATE PROCEDURE [TimesFutebol_FiltraGrade]
 @p1 varchar(255) = NULL,
@@ -13764,10 +13806,11 @@ AS
 INSERT INTO [Transferencia Estoques] ([Código Produto], [Quantidade], [Preço], [Valor], [Operador], [Loja], [Código Transferencia], [Código Estoque Origem], [Código Estoque Destino], [Perdas], [Transferência], [Almoxarifado], [Processamento], [Loja Destino], [Transferência Loja], [Almoxarifado Composto], [Parte Composto]) VALUES (@Código_Produto, @Quantidade, @Preço, @Valor, @Operador, @Loja, @Código_Transferencia, @Código_Estoque_Origem, @Código_Estoque_Destino, @Perdas, @Transferência, @Almoxarifado, @Processamento, @Loja_Destino, @Transferência_Loja, @Almoxarifado_Composto, @Parte_Composto)
 GO
 CREATE PROCEDURE [Unidades_Carrega]
-@Codigo int = 0
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: every unit
-SELECT [id], [unidade], [descricao] FROM [Unidades] WHERE ISNULL(@Codigo, 0) = 0 OR [id] = @Codigo ORDER BY [unidade]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [id], [unidade], [descricao] FROM [Unidades] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [id] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [unidade] LIKE '%' + @Filtro + '%') ORDER BY [id]
 GO
 CREATE PROCEDURE [Unidades_Delete]
 @Codigo int = NULL
