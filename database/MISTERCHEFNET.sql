@@ -2063,14 +2063,14 @@ CREATE TABLE [Contas a Pagar] (
 [Data Pagamento] datetime NULL,
 [Data Registro] datetime NULL,
 [Emissão Pagamento] datetime NULL,
-[Frete] decimal(18,4) NULL,
+[Frete] bit NULL DEFAULT 0,
 [IE] varchar(20) NULL,
-[Investimento] varchar(100) NULL,
-[Isenta ou nao-Tributada] bit NULL DEFAULT 0,
+[Investimento] bit NULL DEFAULT 0,
+[Isenta ou nao-Tributada] decimal(18,4) NULL,
 [Modalidade Frete] varchar(100) NULL,
 [Modelo NF] varchar(100) NULL,
 [Operador] varchar(100) NULL,
-[Outras] varchar(100) NULL,
+[Outras] decimal(18,4) NULL,
 [Serie NF] varchar(100) NULL,
 [Subserie NF] varchar(100) NULL,
 [UF] varchar(2) NULL,
@@ -2078,7 +2078,8 @@ CREATE TABLE [Contas a Pagar] (
 [Valor Pagamento] decimal(18,4) NULL,
 [Operador Delete] varchar(100) NULL,
 [Data Delete] datetime NULL,
-[Motivo Delete] varchar(255) NULL
+[Motivo Delete] varchar(255) NULL,
+[Pagamento Multiplo] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Contas Canceladas] (
@@ -8520,93 +8521,106 @@ SELECT P2.[Nome Conta] AS [Plano 2], P1.[Nome Conta] AS [Plano 1], P2.[Código C
 WHERE P2.[Número Plano] = 2 AND P1.[Nome Conta] = @Plano1 ORDER BY P2.[Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Pagar_Delete_Registro]
-@N_Controle datetime = NULL,
+@NumeroControle int = NULL,
 @Loja int = NULL,
 @Deletado bit = NULL,
-@Operador varchar(255) = NULL,
-@DataDel datetime = NULL,
-@MotivoDel varchar(255) = NULL
+@OperadorDelete varchar(100) = NULL,
+@DataDelete datetime = NULL,
+@MotivoDelete varchar(255) = NULL
 AS
-DELETE FROM [Contas a Pagar] WHERE [N Controle] = @N_Controle AND [Loja] = @Loja AND [Deletado] = @Deletado AND [Operador] = @Operador
+-- the account stays, marked deleted with who, when and why
+UPDATE [Contas a Pagar] SET [Deletado] = @Deletado, [Operador Delete] = @OperadorDelete, [Data Delete] = @DataDelete, [Motivo Delete] = @MotivoDelete
+WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Existe]
-@Credor varchar(255) = NULL,
-@DataVcto datetime = NULL,
+@Credor varchar(100) = NULL,
+@DataVencimento datetime = NULL,
 @Valor decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [N Controle] FROM [Contas a Pagar]
+WHERE [Credor] = @Credor AND [Data Vencimento] = @DataVencimento AND [Valor] = @Valor AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Contas_Pagar_Filtra_DataVencimento]
-@Condicao datetime = NULL,
-@Condicao2 datetime = NULL,
+@DataInicial datetime = NULL,
+@DataFinal datetime = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Atualização] BETWEEN @Condicao AND @Condicao2
+SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histórico1], [Plano de Contas], [Plano de Contas2], [N Documento], [Data Emissão], [Valor Pagamento], [Data Pagamento] FROM [Contas a Pagar]
+WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 AND [Data Vencimento] >= @DataInicial AND [Data Vencimento] < DATEADD(day, 1, @DataFinal)
+ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histórico1], [Plano de Contas], [Plano de Contas2], [N Documento], [Data Emissão], [Valor Pagamento], [Data Pagamento] FROM [Contas a Pagar]
+WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+AND ((@Pesquisa = 'Nº Controle' AND [N Controle] = @BuscaRapida) OR (@Pesquisa = 'Valor' AND [Valor] = @BuscaRapida))
+ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histórico1], [Plano de Contas], [Plano de Contas2], [N Documento], [Data Emissão], [Valor Pagamento], [Data Pagamento] FROM [Contas a Pagar]
+WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+AND ((@Pesquisa = 'Credor' AND [Credor] LIKE @BuscaRapida) OR (@Pesquisa = 'Histórico' AND [Histórico1] LIKE @BuscaRapida) OR (@Pesquisa = 'Nº Documento' AND [N Documento] LIKE @BuscaRapida))
+ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Inserir_Registro_01_28]
-@GUID varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Emissao datetime = NULL,
-@ValidaFimSemana datetime = NULL,
-@Credor varchar(255) = NULL,
+@GUID varchar(50) = NULL,
+@Operador varchar(100) = NULL,
+@DataEmissao datetime = NULL,
+@DataVencimento datetime = NULL,
+@Credor varchar(100) = NULL,
 @Valor decimal(18,4) = NULL,
-@p7 varchar(255) = NULL,
-@N_Documento varchar(255) = NULL,
-@Investimento varchar(255) = NULL,
-@CodigoBarra varchar(255) = NULL,
-@PlanoConta1 varchar(255) = NULL,
-@PlanoConta2 varchar(255) = NULL,
+@Banco varchar(100) = NULL,
+@NumeroDocumento varchar(100) = NULL,
+@Investimento bit = NULL,
+@CodigoBarras varchar(100) = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
 @Historico varchar(255) = NULL,
 @Loja int = NULL,
 @Compra bit = NULL,
-@NumeroPedido decimal(18,4) = NULL,
-@Frete decimal(18,4) = NULL,
-@CNPJ varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@UF varchar(255) = NULL,
-@Modelo_NF varchar(255) = NULL,
-@Serie_NF varchar(255) = NULL,
-@Subserie_NF varchar(255) = NULL,
-@CFOP varchar(255) = NULL,
-@Base_Calculo_ICMS decimal(18,4) = NULL,
-@Isenta_ou_nao_Tributada bit = NULL,
+@NumeroPedido int = NULL,
+@Frete bit = NULL,
+@CNPJ varchar(20) = NULL,
+@IE varchar(20) = NULL,
+@UF varchar(2) = NULL,
+@ModeloNF varchar(100) = NULL,
+@SerieNF varchar(100) = NULL,
+@SubserieNF varchar(100) = NULL,
+@CFOP varchar(100) = NULL,
+@BaseCalculoICMS decimal(18,4) = NULL,
+@IsentaNaoTributada decimal(18,4) = NULL,
 @OutrasDespesas decimal(18,4) = NULL,
-@Modalidade_Frete varchar(255) = NULL,
-@Valor_ICMS decimal(18,4) = NULL,
-@N_Controle_Recebimento int = NULL
+@ModalidadeFrete varchar(100) = NULL,
+@ValorICMS decimal(18,4) = NULL,
+@NumeroControleRecebimento int = NULL
 AS
-INSERT INTO [Contas a Pagar] ([GUID], [Operador], [Data Emissão], [Data Vencimento], [Credor], [Valor], [Banco], [N Documento], [Investimento], [Código Barras], [Plano de Contas], [Plano de Contas2], [Histórico1], [Loja], [Compra], [Nº Pedido], [Frete], [CNPJ], [IE], [UF], [Modelo NF], [Serie NF], [Subserie NF], [CFOP], [Base Calculo ICMS], [Isenta ou nao-Tributada], [Modalidade Frete], [Valor ICMS], [N Controle Recebimento]) VALUES (@GUID, @Operador, @Emissao, @ValidaFimSemana, @Credor, @Valor, @p7, @N_Documento, @Investimento, @CodigoBarra, @PlanoConta1, @PlanoConta2, @Historico, @Loja, @Compra, @NumeroPedido, @Frete, @CNPJ, @IE, @UF, @Modelo_NF, @Serie_NF, @Subserie_NF, @CFOP, @Base_Calculo_ICMS, @Isenta_ou_nao_Tributada, @Modalidade_Frete, @Valor_ICMS, @N_Controle_Recebimento)
+INSERT INTO [Contas a Pagar] ([GUID], [Operador], [Data Emissão], [Data Vencimento], [Credor], [Valor], [Banco], [N Documento], [Investimento], [Código Barras], [Plano de Contas], [Plano de Contas2], [Histórico1], [Loja], [Compra], [Nº Pedido], [Frete], [CNPJ], [IE], [UF], [Modelo NF], [Serie NF], [Subserie NF], [CFOP], [Base Calculo ICMS], [Isenta ou nao-Tributada], [Outras], [Modalidade Frete], [Valor ICMS], [N Controle Recebimento], [Data Registro], [Data Atualização], [Pagamento], [Deletado])
+VALUES (@GUID, @Operador, @DataEmissao, @DataVencimento, @Credor, @Valor, @Banco, @NumeroDocumento, @Investimento, @CodigoBarras, @PlanoContas1, @PlanoContas2, @Historico, @Loja, @Compra, @NumeroPedido, @Frete, @CNPJ, @IE, @UF, @ModeloNF, @SerieNF, @SubserieNF, @CFOP, @BaseCalculoICMS, @IsentaNaoTributada, @OutrasDespesas, @ModalidadeFrete, @ValorICMS, @NumeroControleRecebimento, GETDATE(), GETDATE(), 0, 0)
 GO
 CREATE PROCEDURE [Contas_Pagar_Pagamento]
-@N_Controle datetime = NULL,
+@NumeroControle int = NULL,
 @Loja int = NULL,
 @Pagamento bit = NULL,
-@DataPgto datetime = NULL,
-@ValorPgto decimal(18,4) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Histórico1 varchar(255) = NULL,
-@ContaFinanceira decimal(18,4) = NULL,
-@Cheque varchar(255) = NULL,
-@EmissaoPgto datetime = NULL,
-@Multiplo bit = NULL
+@DataPagamento datetime = NULL,
+@ValorPagamento decimal(18,4) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@Historico varchar(255) = NULL,
+@CodigoContaFinanceira int = NULL,
+@Cheque varchar(100) = NULL,
+@EmissaoPagamento datetime = NULL,
+@PagamentoMultiplo bit = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Atualização] BETWEEN @DataPgto AND @EmissaoPgto
+UPDATE [Contas a Pagar] SET [Pagamento] = @Pagamento, [Data Pagamento] = @DataPagamento, [Valor Pagamento] = @ValorPagamento, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Histórico1] = @Historico, [Código Conta] = @CodigoContaFinanceira, [Cheque] = @Cheque, [Emissão Pagamento] = @EmissaoPagamento, [Pagamento Multiplo] = @PagamentoMultiplo
+WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Pagamento_Seleciona_Contas_Bancarias]
 @Loja int = NULL
@@ -8614,48 +8628,49 @@ AS
 SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Contas_Pagar_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL,
+@NumeroControle int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Contas a Pagar] WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL,
+@GUID varchar(50) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Contas a Pagar] WHERE [GUID] = @GUID AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Update_Registro_01_28]
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Data_Emissão datetime = NULL,
-@DataVcto datetime = NULL,
-@Credor varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@DataEmissao datetime = NULL,
+@DataVencimento datetime = NULL,
+@Credor varchar(100) = NULL,
 @Valor decimal(18,4) = NULL,
-@Banco varchar(255) = NULL,
-@N_Documento varchar(255) = NULL,
-@Investimento varchar(255) = NULL,
-@Código_Barras float = NULL,
-@PlanoContas1 varchar(255) = NULL,
-@Plano_de_Contas2 varchar(255) = NULL,
+@Banco varchar(100) = NULL,
+@NumeroDocumento varchar(100) = NULL,
+@Investimento bit = NULL,
+@CodigoBarras varchar(100) = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
 @Historico varchar(255) = NULL,
-@NumeroControle decimal(18,4) = NULL,
+@NumeroControle int = NULL,
 @Loja int = NULL,
-@Frete decimal(18,4) = NULL,
-@CNPJ varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@UF varchar(255) = NULL,
-@Modelo_NF varchar(255) = NULL,
-@Serie_NF varchar(255) = NULL,
-@Subserie_NF varchar(255) = NULL,
-@CFOP varchar(255) = NULL,
-@Base_Calculo_ICMS decimal(18,4) = NULL,
-@Isenta decimal(18,4) = NULL,
-@Outras varchar(255) = NULL,
-@Modalidade decimal(18,4) = NULL,
-@Valor_ICMS decimal(18,4) = NULL
+@Frete bit = NULL,
+@CNPJ varchar(20) = NULL,
+@IE varchar(20) = NULL,
+@UF varchar(2) = NULL,
+@ModeloNF varchar(100) = NULL,
+@SerieNF varchar(100) = NULL,
+@SubserieNF varchar(100) = NULL,
+@CFOP varchar(100) = NULL,
+@BaseCalculoICMS decimal(18,4) = NULL,
+@IsentaNaoTributada decimal(18,4) = NULL,
+@OutrasDespesas decimal(18,4) = NULL,
+@ModalidadeFrete varchar(100) = NULL,
+@ValorICMS decimal(18,4) = NULL
 AS
-UPDATE [Contas a Pagar] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Data Emissão] = @Data_Emissão, [Credor] = @Credor, [Valor] = @Valor, [Banco] = @Banco, [N Documento] = @N_Documento, [Investimento] = @Investimento, [Plano de Contas2] = @Plano_de_Contas2, [Frete] = @Frete, [CNPJ] = @CNPJ, [IE] = @IE, [UF] = @UF, [Modelo NF] = @Modelo_NF, [Serie NF] = @Serie_NF, [Subserie NF] = @Subserie_NF, [CFOP] = @CFOP, [Base Calculo ICMS] = @Base_Calculo_ICMS, [Outras] = @Outras, [Valor ICMS] = @Valor_ICMS WHERE [Código Barras] = @Código_Barras AND [Loja] = @Loja
+UPDATE [Contas a Pagar] SET [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Data Emissão] = @DataEmissao, [Data Vencimento] = @DataVencimento, [Credor] = @Credor, [Valor] = @Valor, [Banco] = @Banco, [N Documento] = @NumeroDocumento, [Investimento] = @Investimento, [Código Barras] = @CodigoBarras, [Plano de Contas] = @PlanoContas1, [Plano de Contas2] = @PlanoContas2, [Histórico1] = @Historico, [Frete] = @Frete, [CNPJ] = @CNPJ, [IE] = @IE, [UF] = @UF, [Modelo NF] = @ModeloNF, [Serie NF] = @SerieNF, [Subserie NF] = @SubserieNF, [CFOP] = @CFOP, [Base Calculo ICMS] = @BaseCalculoICMS, [Isenta ou nao-Tributada] = @IsentaNaoTributada, [Outras] = @OutrasDespesas, [Modalidade Frete] = @ModalidadeFrete, [Valor ICMS] = @ValorICMS
+WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Reimpressas_Inserir]
 @Cupom decimal(18,4) = NULL,
