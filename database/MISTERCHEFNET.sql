@@ -7209,88 +7209,115 @@ AS
 SELECT [codigo] AS [Codigo], [Descricao], [ValorDesconto] FROM [Combo] WHERE [Código Loja] = @Loja ORDER BY [codigo]
 GO
 CREATE PROCEDURE [ComboProduto_Carrega_Grade_ProdutosSubGrupo]
-@CodigoComboEdicao decimal(18,4) = NULL,
-@codigoSubGrupo int = NULL,
-@Código_Loja int = NULL
+@CodigoCombo int = NULL,
+@CodigoSubGrupo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+-- the subgroup's products, selecionado when the combo holds them
+SELECT CAST(CASE WHEN EXISTS (SELECT 1 FROM [ComboEstoque] CE WHERE CE.[CODIGOCOMBO] = @CodigoCombo AND CE.[CodigoSubGrupo] = @CodigoSubGrupo AND CE.[CODIGOLOJA] = @Loja AND CE.[CodigoEstoque] = E.[Código Produto]) THEN 1 ELSE 0 END AS bit) AS [selecionado],
+E.[Código Produto] AS [Codigo], E.[Nome Produto] AS [Descricao]
+FROM [Estoque] E INNER JOIN [Grupo Subgrupo] G ON G.[Descrição] = E.[Subgrupo] AND G.[Loja] = E.[Loja]
+WHERE G.[Código] = @CodigoSubGrupo AND E.[Loja] = @Loja
+ORDER BY E.[Nome Produto]
 GO
 CREATE PROCEDURE [ComboProduto_Carrega_Grade_SubGrupos]
-@CodigoComboEdicao varchar(255) = NULL
+@CodigoCombo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+SELECT C.[CodigoSubGrupo], G.[Descrição] AS [DescricaoSubGrupo], C.[QuantidadeItens]
+FROM [ComboSubgrupo] C LEFT JOIN [Grupo Subgrupo] G ON G.[Código] = C.[CodigoSubGrupo] AND G.[Loja] = C.[CODIGOLOJA]
+WHERE C.[CODIGOCOMBO] = @CodigoCombo AND C.[CODIGOLOJA] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Copiar_Combo_Lojas]
-@codigo float = NULL,
-@Código_Loja int = NULL,
-@dsLojas varchar(255) = NULL
+@CodigoCombo int = NULL,
+@LojaOrigem int = NULL,
+@LojaDestino int = NULL
 AS
-SELECT * FROM [Combo] WHERE (@codigo IS NULL OR [codigo] = @codigo) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+-- the combo, its subgroups and products copied under the same code to the other store
+DELETE FROM [ComboEstoque] WHERE [CODIGOCOMBO] = @CodigoCombo AND [CODIGOLOJA] = @LojaDestino
+DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = @CodigoCombo AND [CODIGOLOJA] = @LojaDestino
+DELETE FROM [Combo] WHERE [codigo] = @CodigoCombo AND [Código Loja] = @LojaDestino
+INSERT INTO [Combo] ([codigo], [Código Loja], [Descricao], [ValorDesconto], [Operador], [DataAtualizacao])
+SELECT [codigo], @LojaDestino, [Descricao], [ValorDesconto], [Operador], GETDATE() FROM [Combo] WHERE [codigo] = @CodigoCombo AND [Código Loja] = @LojaOrigem
+INSERT INTO [ComboSubgrupo] ([CODIGOCOMBO], [CodigoSubGrupo], [CODIGOLOJA], [QuantidadeItens])
+SELECT [CODIGOCOMBO], [CodigoSubGrupo], @LojaDestino, [QuantidadeItens] FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = @CodigoCombo AND [CODIGOLOJA] = @LojaOrigem
+INSERT INTO [ComboEstoque] ([CODIGOCOMBO], [CodigoSubGrupo], [CODIGOLOJA], [CodigoEstoque], [Data Atualização])
+SELECT [CODIGOCOMBO], [CodigoSubGrupo], @LojaDestino, [CodigoEstoque], GETDATE() FROM [ComboEstoque] WHERE [CODIGOCOMBO] = @CodigoCombo AND [CODIGOLOJA] = @LojaOrigem
 GO
 CREATE PROCEDURE [ComboProduto_Delete_Registro]
-@codigo float = NULL,
-@Código_Loja int = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Combo] WHERE [codigo] = @codigo AND [Código Loja] = @Código_Loja
+DELETE FROM [ComboEstoque] WHERE [CODIGOCOMBO] = @Codigo AND [CODIGOLOJA] = @Loja
+DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = @Codigo AND [CODIGOLOJA] = @Loja
+DELETE FROM [Combo] WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Delete_Subgrupos]
-@codigo float = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Combo] WHERE [codigo] = @codigo
+DELETE FROM [ComboEstoque] WHERE [CODIGOCOMBO] = @Codigo AND [CODIGOLOJA] = @Loja
+DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = @Codigo AND [CODIGOLOJA] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Filtra_Grade_Codigo]
-@BuscaRapida decimal(18,4) = NULL,
-@Código_Loja int = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+SELECT [codigo] AS [Codigo], [Descricao], [ValorDesconto] FROM [Combo] WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Filtra_Grade_Descricao]
-@BuscaRapida varchar(255) = NULL,
-@Código_Loja int = NULL
+@Descricao varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+SELECT [codigo] AS [Codigo], [Descricao], [ValorDesconto] FROM [Combo] WHERE [Descricao] LIKE @Descricao AND [Código Loja] = @Loja ORDER BY [codigo]
 GO
 CREATE PROCEDURE [ComboProduto_Inserir_Registro]
-@Código_Loja int = NULL,
+@Loja int = NULL,
 @Descricao varchar(255) = NULL,
 @ValorDesconto decimal(18,4) = NULL,
-@Operador varchar(255) = NULL
+@Operador varchar(100) = NULL
 AS
-INSERT INTO [Combo] ([Código Loja], [Descricao], [ValorDesconto], [Operador]) VALUES (@Código_Loja, @Descricao, @ValorDesconto, @Operador)
+DECLARE @Codigo int
+SELECT @Codigo = ISNULL(MAX([codigo]), 0) + 1 FROM [Combo] WHERE [Código Loja] = @Loja
+INSERT INTO [Combo] ([codigo], [Código Loja], [Descricao], [ValorDesconto], [Operador], [DataAtualizacao]) VALUES (@Codigo, @Loja, @Descricao, @ValorDesconto, @Operador, GETDATE())
+SELECT @Codigo AS [codigo]
 GO
 CREATE PROCEDURE [ComboProduto_Inserir_Subgrupo]
-@CodigoComboEdicao decimal(18,4) = NULL,
-@codigoSubGrupo int = NULL,
-@Código_Loja int = NULL,
+@CodigoCombo int = NULL,
+@CodigoSubGrupo int = NULL,
+@Loja int = NULL,
 @QuantidadeItens decimal(18,4) = NULL
 AS
-INSERT INTO [Combo] ([codigoSubGrupo], [Código Loja], [QuantidadeItens]) VALUES (@codigoSubGrupo, @Código_Loja, @QuantidadeItens)
+INSERT INTO [ComboSubgrupo] ([CODIGOCOMBO], [CodigoSubGrupo], [CODIGOLOJA], [QuantidadeItens]) VALUES (@CodigoCombo, @CodigoSubGrupo, @Loja, @QuantidadeItens)
 GO
 CREATE PROCEDURE [ComboProduto_Inserir_Subgrupo_produto]
-@CodigoComboEdicao decimal(18,4) = NULL,
-@codigoSubGrupo int = NULL
+@CodigoCombo int = NULL,
+@CodigoSubGrupo int = NULL,
+@Loja int = NULL,
+@CodigoProduto decimal(18,4) = NULL
 AS
-INSERT INTO [Combo] ([codigoSubGrupo]) VALUES (@codigoSubGrupo)
+INSERT INTO [ComboEstoque] ([CODIGOCOMBO], [CodigoSubGrupo], [CODIGOLOJA], [CodigoEstoque], [Data Atualização]) VALUES (@CodigoCombo, @CodigoSubGrupo, @Loja, @CodigoProduto, GETDATE())
 GO
 CREATE PROCEDURE [ComboProduto_Seleciona_Codigo_Subgrupo]
-@codigoSubGrupo int = NULL
+@Subgrupo varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo] WHERE (@codigoSubGrupo IS NULL OR [codigoSubGrupo] = @codigoSubGrupo)
+SELECT [Código] AS [codigo] FROM [Grupo Subgrupo] WHERE [Descrição] = @Subgrupo AND [Grupo] = 'SUBGRUPO' AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Seleciona_Registro]
-@CodigoComboEdicao varchar(255) = NULL,
-@Código_Loja int = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT [codigo], [Descricao], [ValorDesconto], [Operador], [DataAtualizacao] FROM [Combo] WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Update_Registro]
-@CodigoComboEdicao decimal(18,4) = NULL,
-@Código_Loja int = NULL,
+@Codigo int = NULL,
+@Loja int = NULL,
 @Descricao varchar(255) = NULL,
 @ValorDesconto decimal(18,4) = NULL,
-@Operador varchar(255) = NULL
+@Operador varchar(100) = NULL
 AS
-UPDATE [Combo] SET [Descricao] = @Descricao, [ValorDesconto] = @ValorDesconto, [Operador] = @Operador WHERE [Código Loja] = @Código_Loja
+UPDATE [Combo] SET [Descricao] = @Descricao, [ValorDesconto] = @ValorDesconto, [Operador] = @Operador, [DataAtualizacao] = GETDATE() WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComissoesLocal_Insert]
 @ConfigAgenteCodigo varchar(255) = NULL,
