@@ -3834,6 +3834,7 @@ CREATE TABLE [Mapa Resumo] (
 [R] varchar(100) NULL,
 [Código Loja] int NULL,
 [Versao] int NULL,
+[GUID] varchar(50) NULL,
 CONSTRAINT [PK_Mapa Resumo] PRIMARY KEY ([ID])
 )
 GO
@@ -11205,17 +11206,28 @@ AS
 SELECT * FROM [Lojas]
 GO
 CREATE PROCEDURE [Mapa_Resumo_Delete]
+@ID int = NULL
 AS
-DELETE FROM [Mapa Resumo]
+DELETE FROM [Mapa Resumo] WHERE [ID] = @ID
 GO
 CREATE PROCEDURE [Mapa_Resumo_Filter]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL,
-@p3 varchar(255) = NULL,
-@p4 varchar(255) = NULL,
-@Código_Loja int = NULL
+@Pesquisa varchar(100) = NULL,
+@Numero int = NULL,
+@Texto varchar(255) = NULL,
+@Data datetime = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Mapa Resumo] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+-- @Pesquisa picks the criterion: a number (CRZ, Nº Caixa, Nº ECF), a date (Data Movimento) or a text (Marca ECF, Nº Série ECF)
+SELECT [Data Movimento], [Nº Serie ECF], [Nº ECF], [Marca ECF], [Modelo ECF], [Tipo ECF], [COO], [CRO], [CRZ], [Data/Hora Emissao Z], [Nº Caixa], [ID]
+FROM [Mapa Resumo]
+WHERE [Código Loja] = @Loja
+AND ((@Pesquisa = 'CRZ' AND [CRZ] = @Numero)
+  OR (@Pesquisa = 'Nº Caixa' AND [Nº Caixa] = @Numero)
+  OR (@Pesquisa = 'Nº ECF' AND [Nº ECF] = @Numero)
+  OR (@Pesquisa = 'Data Movimento' AND [Data Movimento] >= @Data AND [Data Movimento] < DATEADD(day, 1, @Data))
+  OR (@Pesquisa = 'Marca ECF' AND [Marca ECF] LIKE @Texto)
+  OR (@Pesquisa = 'Nº Série ECF' AND [Nº Serie ECF] LIKE @Texto))
+ORDER BY [Data Movimento] DESC, [ID] DESC
 GO
 CREATE PROCEDURE [Mapa_Resumo_Insert]
 @ConfigDiaECF datetime = NULL,
@@ -11236,10 +11248,11 @@ SELECT [Data Movimento], [Nº Serie ECF], [Nº ECF], [Marca ECF], [Modelo ECF], 
 FROM [Mapa Resumo] WHERE [Código Loja] = @Loja ORDER BY [Data Movimento] DESC, [ID] DESC
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select_Um]
-@Codigo varchar(255) = NULL,
-@p2 bit = NULL
+@Codigo varchar(50) = NULL,
+@PorGUID bit = 0
 AS
-SELECT * FROM [Mapa Resumo]
+-- @PorGUID 1: @Codigo is the row's GUID, 0: its ID
+SELECT * FROM [Mapa Resumo] WHERE (@PorGUID = 1 AND [GUID] = @Codigo) OR (@PorGUID = 0 AND [ID] = @Codigo)
 GO
 CREATE PROCEDURE [Mapa_Resumo_Update]
 @ID int = NULL,
