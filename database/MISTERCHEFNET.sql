@@ -6523,8 +6523,9 @@ AS
 SELECT * FROM [Cadastro Ruas]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Deleta_Registro]
+@Contador int = NULL
 AS
-DELETE FROM [Cadastro Ruas]
+DELETE FROM [Cadastro Ruas] WHERE [Contador] = @Contador
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Filtra_Grade_Numero]
 @Pesquisa varchar(255) = NULL,
@@ -8898,8 +8899,9 @@ AS
 SELECT * FROM [Descontos Tipos]
 GO
 CREATE PROCEDURE [Descontos_Tipos_Deleta_Registro]
+@CodigoDesconto decimal(18,4) = NULL
 AS
-DELETE FROM [Descontos Tipos]
+DELETE FROM [Descontos Tipos] WHERE [Código Desconto] = @CodigoDesconto
 GO
 CREATE PROCEDURE [Descontos_Tipos_Filtra_Grade_Booleano]
 @p1 bit = NULL,
@@ -13025,8 +13027,9 @@ AS
 SELECT * FROM [Recebimentos]
 GO
 CREATE PROCEDURE [Recebimento_Deleta_Cartao_Gerado]
+@Cartao decimal(18,4) = NULL
 AS
-DELETE FROM [Recebimentos]
+DELETE FROM [Cartoes Gerados] WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @DayHour datetime = NULL,
