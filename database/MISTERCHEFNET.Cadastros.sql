@@ -1,3 +1,9 @@
+CREATE TABLE [Produtos Desconto] (
+[Código Desconto] decimal(18,4) NULL,
+[Código Produto] float NULL,
+[Nome Produto] varchar(100) NULL
+)
+GO
 CREATE TABLE [NCM] (
 [NCM] varchar(10) NOT NULL,
 [DESCRICAO] varchar(500) NULL,

@@ -12929,27 +12929,29 @@ AS
 DELETE FROM [Produto] WHERE [Código Produto] = @Código_Produto
 GO
 CREATE PROCEDURE [Produtos_Desconto_Carrega_Grade]
-@Código_Desconto decimal(18,4) = NULL
+@CodigoDesconto decimal(18,4) = NULL
 AS
-SELECT * FROM [Produto]
+SELECT [Código Produto], [Nome Produto] FROM [Produtos Desconto] WHERE [Código Desconto] = @CodigoDesconto ORDER BY [Nome Produto]
 GO
 CREATE PROCEDURE [Produtos_Desconto_Deleta_Registro]
-@Código int = NULL,
-@p2 decimal(18,4) = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@CodigoProduto varchar(20) = ''
 AS
-DELETE FROM [Produto] WHERE [Código] = @Código
+-- @CodigoProduto '' or 0: every product of the discount
+DELETE FROM [Produtos Desconto] WHERE [Código Desconto] = @CodigoDesconto AND (ISNULL(@CodigoProduto, '') IN ('', '0') OR [Código Produto] = @CodigoProduto)
 GO
 CREATE PROCEDURE [Produtos_Desconto_Inserir]
-@Código_Desconto decimal(18,4) = NULL,
-@Código_Produto float = NULL,
-@Nome_Produto varchar(255) = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@CodigoProduto float = NULL,
+@NomeProduto varchar(100) = NULL
 AS
-INSERT INTO [Produto] ([Código Desconto], [Código Produto], [Nome Produto]) VALUES (@Código_Desconto, @Código_Produto, @Nome_Produto)
+INSERT INTO [Produtos Desconto] ([Código Desconto], [Código Produto], [Nome Produto]) VALUES (@CodigoDesconto, @CodigoProduto, @NomeProduto)
 GO
 CREATE PROCEDURE [Produtos_Desconto_Verifica_Cadastrado]
-@Código int = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@CodigoProduto float = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
+SELECT [Código Produto] FROM [Produtos Desconto] WHERE [Código Desconto] = @CodigoDesconto AND [Código Produto] = @CodigoProduto
 GO
 CREATE PROCEDURE [Produtos_Inserir_Cancelamento]
 @Mesa decimal(18,4) = NULL,
@@ -13517,26 +13519,28 @@ AS
 SELECT * FROM [Status CE]
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Carrega_Grade]
-@DESCONTO decimal(18,4) = NULL
+@CodigoDesconto decimal(18,4) = NULL
 AS
-SELECT * FROM [Subgrupos Desconto]
+SELECT [Subgrupo] FROM [Subgrupos Desconto] WHERE [DESCONTO] = @CodigoDesconto ORDER BY [Subgrupo]
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Deleta_Registro]
-@Codigo float = NULL,
-@p2 varchar(255) = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@Subgrupo varchar(100) = ''
 AS
-DELETE FROM [Subgrupos Desconto] WHERE [Codigo] = @Codigo
+-- @Subgrupo '': every subgroup of the discount
+DELETE FROM [Subgrupos Desconto] WHERE [DESCONTO] = @CodigoDesconto AND (ISNULL(@Subgrupo, '') = '' OR [Subgrupo] = @Subgrupo)
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Inserir]
-@DESCONTO decimal(18,4) = NULL,
-@Subgrupo varchar(255) = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-INSERT INTO [Subgrupos Desconto] ([DESCONTO], [Subgrupo]) VALUES (@DESCONTO, @Subgrupo)
+INSERT INTO [Subgrupos Desconto] ([DESCONTO], [Subgrupo]) VALUES (@CodigoDesconto, @Subgrupo)
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Verifica_Cadastrado]
-@Codigo float = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-SELECT * FROM [Subgrupos Desconto] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT [Subgrupo] FROM [Subgrupos Desconto] WHERE [DESCONTO] = @CodigoDesconto AND [Subgrupo] = @Subgrupo
 GO
 CREATE PROCEDURE [Table_Live_Delete]
 @Numero_Cupom int = NULL,
