@@ -2063,19 +2063,23 @@ CREATE TABLE [Contas a Pagar] (
 [Data Pagamento] datetime NULL,
 [Data Registro] datetime NULL,
 [Emissão Pagamento] datetime NULL,
-[Frete] decimal(18,4) NULL,
+[Frete] bit NULL DEFAULT 0,
 [IE] varchar(20) NULL,
-[Investimento] varchar(100) NULL,
-[Isenta ou nao-Tributada] bit NULL DEFAULT 0,
+[Investimento] bit NULL DEFAULT 0,
+[Isenta ou nao-Tributada] decimal(18,4) NULL,
 [Modalidade Frete] varchar(100) NULL,
 [Modelo NF] varchar(100) NULL,
 [Operador] varchar(100) NULL,
-[Outras] varchar(100) NULL,
+[Outras] decimal(18,4) NULL,
 [Serie NF] varchar(100) NULL,
 [Subserie NF] varchar(100) NULL,
 [UF] varchar(2) NULL,
 [Valor ICMS] decimal(18,4) NULL,
-[Valor Pagamento] decimal(18,4) NULL
+[Valor Pagamento] decimal(18,4) NULL,
+[Operador Delete] varchar(100) NULL,
+[Data Delete] datetime NULL,
+[Motivo Delete] varchar(255) NULL,
+[Pagamento Multiplo] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Contas Canceladas] (
@@ -2131,9 +2135,9 @@ CREATE TABLE [Contas Financeiras] (
 [DigitoVerificadorAgencia] varchar(100) NULL,
 [NomeFavorecido] varchar(100) NULL,
 [CpfCnpj] varchar(20) NULL,
-[DebitoAutomatico] decimal(18,4) NULL,
+[DebitoAutomatico] bit NULL DEFAULT 0,
 [Codigobanco] int NULL,
-[CodigoConvenio] int NULL,
+[CodigoConvenio] varchar(20) NULL,
 [Descricao] varchar(255) NULL,
 [DigitoConvenio] varchar(100) NULL,
 [DigitoVerificadorContaCorrente] varchar(100) NULL,
@@ -2983,7 +2987,9 @@ CREATE TABLE [Estoque Cadastro] (
 [Quantidade Contada] decimal(18,4) NULL,
 [SubGrupo] varchar(100) NULL,
 [Unidade] varchar(100) NULL,
-[Valor] decimal(18,4) NULL
+[Valor] decimal(18,4) NULL,
+[Operador] varchar(100) NULL,
+[Data Atualização] datetime NULL
 )
 GO
 CREATE TABLE [EstoqueCOFINS] (
@@ -3398,6 +3404,7 @@ CREATE TABLE [Grupo Subgrupo] (
 [Data Atualização] datetime NULL,
 [Operador] varchar(100) NULL,
 [CodigoFase] int NULL,
+[GUID] varchar(50) NULL,
 CONSTRAINT [PK_Grupo Subgrupo] PRIMARY KEY ([Código], [Loja])
 )
 GO
@@ -3827,6 +3834,7 @@ CREATE TABLE [Mapa Resumo] (
 [R] varchar(100) NULL,
 [Código Loja] int NULL,
 [Versao] int NULL,
+[GUID] varchar(50) NULL,
 CONSTRAINT [PK_Mapa Resumo] PRIMARY KEY ([ID])
 )
 GO
@@ -4253,26 +4261,26 @@ CREATE TABLE [NFCeNaoProcessada] (
 )
 GO
 CREATE TABLE [NFe] (
-[ImpressaoRetratoDanfe] varchar(100) NULL,
-[Homologacao] varchar(100) NULL,
+[ImpressaoRetratoDanfe] bit NULL DEFAULT 0,
+[Homologacao] bit NULL DEFAULT 0,
 [VersaoEmissor] varchar(10) NULL,
 [VersaoLayout] varchar(10) NULL,
 [NaturezaOp] varchar(100) NULL,
 [VENDA] varchar(100) NULL,
-[AssinarXMLNFe] text NULL,
+[AssinarXMLNFe] bit NULL DEFAULT 0,
 [CaminhoRetorno] varchar(255) NULL,
 [CaminhoBackup] varchar(255) NULL,
 [CaminhoErro] varchar(255) NULL,
-[Homologacao_NFCe] varchar(100) NULL,
-[AssinarXML_NFCe] text NULL,
-[ProcessamentoSincrono_NFCe] varchar(100) NULL,
-[IndicadorPresencialDomicilioTelaEnrtega_NFCe] varchar(100) NULL,
-[ValidarNCM_NFCe] varchar(100) NULL,
-[SincronizarRelogio_NFCe] varchar(100) NULL,
+[Homologacao_NFCe] bit NULL DEFAULT 0,
+[AssinarXML_NFCe] bit NULL DEFAULT 0,
+[ProcessamentoSincrono_NFCe] bit NULL DEFAULT 0,
+[IndicadorPresencialDomicilioTelaEnrtega_NFCe] bit NULL DEFAULT 0,
+[ValidarNCM_NFCe] bit NULL DEFAULT 0,
+[SincronizarRelogio_NFCe] bit NULL DEFAULT 0,
 [NumeroSerie_NFCe] int NULL,
 [URL_Servico_FM_NFCe] varchar(255) NULL,
-[ApresentarTextoLeiOlhoNoImposto_NFe] varchar(255) NULL,
-[ApresentarTextoLeiOlhoNoImposto_NFCe] varchar(255) NULL,
+[ApresentarTextoLeiOlhoNoImposto_NFe] bit NULL DEFAULT 0,
+[ApresentarTextoLeiOlhoNoImposto_NFCe] bit NULL DEFAULT 0,
 [NumeroNotaAtual_NFCe] int NULL,
 [Serie] varchar(50) NULL,
 [NomeCertificado] varchar(100) NULL,
@@ -6515,8 +6523,9 @@ AS
 SELECT * FROM [Cadastro Ruas]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Deleta_Registro]
+@Contador int = NULL
 AS
-DELETE FROM [Cadastro Ruas]
+DELETE FROM [Cadastro Ruas] WHERE [Contador] = @Contador
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Filtra_Grade_Numero]
 @Pesquisa varchar(255) = NULL,
@@ -6564,9 +6573,13 @@ AS
 SELECT [Nome Caixa], [Numero Caixa], [Data Caixa], [Em Processo], [Loja] FROM [Caixas em Uso] ORDER BY [Numero Caixa]
 GO
 CREATE PROCEDURE [Carrega_CFOP]
-@p1 decimal(18,4) = NULL
+@Interestadual bit = 0,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [CFOP]
+-- @Interestadual 1: the interstate CFOP of each operation; @Filtro: text the CFOP's name contains
+SELECT CASE WHEN @Interestadual = 1 THEN [CodigoCFOPInterestadual] ELSE [Código CFOP] END AS [Código CFOP], [Nome CFOP]
+FROM [CFOP] WHERE (@Interestadual = 0 OR [CodigoCFOPInterestadual] IS NOT NULL) AND (ISNULL(@Filtro, '') = '' OR [Nome CFOP] LIKE '%' + @Filtro + '%')
+ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Cartoes_Credito_Carrega_Grade]
 @Loja int = NULL
@@ -6745,14 +6758,17 @@ WHERE (( ISNULL(@LojaPesquisa, 0) = 0 AND (ISNULL(@ListaLojas, '') = '' OR CHARI
 ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Tipo]
-@Loja int = NULL
+@Loja int = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT DISTINCT [TipoCliente] AS [Tipo Cliente] FROM [Clientes] WHERE [Loja] = @Loja AND [TipoCliente] IS NOT NULL AND (ISNULL(@Filtro, '') = '' OR CAST([TipoCliente] AS varchar(20)) LIKE '%' + @Filtro + '%') ORDER BY [TipoCliente]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Tipo_Rua]
-@p1 decimal(18,4) = NULL
+@Tipo int = 0,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Clientes]
+-- @Tipo 0: every street type
+SELECT DISTINCT [TIPO] AS [Tipo] FROM [Cadastro Ruas] WHERE [TIPO] IS NOT NULL AND (ISNULL(@Tipo, 0) = 0 OR [TIPO] = @Tipo) AND (ISNULL(@Filtro, '') = '' OR CAST([TIPO] AS varchar(20)) LIKE '%' + @Filtro + '%') ORDER BY [TIPO]
 GO
 CREATE PROCEDURE [Clientes_Delete_Registro]
 @Codigo int = NULL,
@@ -7195,88 +7211,115 @@ AS
 SELECT [codigo] AS [Codigo], [Descricao], [ValorDesconto] FROM [Combo] WHERE [Código Loja] = @Loja ORDER BY [codigo]
 GO
 CREATE PROCEDURE [ComboProduto_Carrega_Grade_ProdutosSubGrupo]
-@CodigoComboEdicao decimal(18,4) = NULL,
-@codigoSubGrupo int = NULL,
-@Código_Loja int = NULL
+@CodigoCombo int = NULL,
+@CodigoSubGrupo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+-- the subgroup's products, selecionado when the combo holds them
+SELECT CAST(CASE WHEN EXISTS (SELECT 1 FROM [ComboEstoque] CE WHERE CE.[CODIGOCOMBO] = @CodigoCombo AND CE.[CodigoSubGrupo] = @CodigoSubGrupo AND CE.[CODIGOLOJA] = @Loja AND CE.[CodigoEstoque] = E.[Código Produto]) THEN 1 ELSE 0 END AS bit) AS [selecionado],
+E.[Código Produto] AS [Codigo], E.[Nome Produto] AS [Descricao]
+FROM [Estoque] E INNER JOIN [Grupo Subgrupo] G ON G.[Descrição] = E.[Subgrupo] AND G.[Loja] = E.[Loja]
+WHERE G.[Código] = @CodigoSubGrupo AND E.[Loja] = @Loja
+ORDER BY E.[Nome Produto]
 GO
 CREATE PROCEDURE [ComboProduto_Carrega_Grade_SubGrupos]
-@CodigoComboEdicao varchar(255) = NULL
+@CodigoCombo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+SELECT C.[CodigoSubGrupo], G.[Descrição] AS [DescricaoSubGrupo], C.[QuantidadeItens]
+FROM [ComboSubgrupo] C LEFT JOIN [Grupo Subgrupo] G ON G.[Código] = C.[CodigoSubGrupo] AND G.[Loja] = C.[CODIGOLOJA]
+WHERE C.[CODIGOCOMBO] = @CodigoCombo AND C.[CODIGOLOJA] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Copiar_Combo_Lojas]
-@codigo float = NULL,
-@Código_Loja int = NULL,
-@dsLojas varchar(255) = NULL
+@CodigoCombo int = NULL,
+@LojaOrigem int = NULL,
+@LojaDestino int = NULL
 AS
-SELECT * FROM [Combo] WHERE (@codigo IS NULL OR [codigo] = @codigo) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+-- the combo, its subgroups and products copied under the same code to the other store
+DELETE FROM [ComboEstoque] WHERE [CODIGOCOMBO] = @CodigoCombo AND [CODIGOLOJA] = @LojaDestino
+DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = @CodigoCombo AND [CODIGOLOJA] = @LojaDestino
+DELETE FROM [Combo] WHERE [codigo] = @CodigoCombo AND [Código Loja] = @LojaDestino
+INSERT INTO [Combo] ([codigo], [Código Loja], [Descricao], [ValorDesconto], [Operador], [DataAtualizacao])
+SELECT [codigo], @LojaDestino, [Descricao], [ValorDesconto], [Operador], GETDATE() FROM [Combo] WHERE [codigo] = @CodigoCombo AND [Código Loja] = @LojaOrigem
+INSERT INTO [ComboSubgrupo] ([CODIGOCOMBO], [CodigoSubGrupo], [CODIGOLOJA], [QuantidadeItens])
+SELECT [CODIGOCOMBO], [CodigoSubGrupo], @LojaDestino, [QuantidadeItens] FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = @CodigoCombo AND [CODIGOLOJA] = @LojaOrigem
+INSERT INTO [ComboEstoque] ([CODIGOCOMBO], [CodigoSubGrupo], [CODIGOLOJA], [CodigoEstoque], [Data Atualização])
+SELECT [CODIGOCOMBO], [CodigoSubGrupo], @LojaDestino, [CodigoEstoque], GETDATE() FROM [ComboEstoque] WHERE [CODIGOCOMBO] = @CodigoCombo AND [CODIGOLOJA] = @LojaOrigem
 GO
 CREATE PROCEDURE [ComboProduto_Delete_Registro]
-@codigo float = NULL,
-@Código_Loja int = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Combo] WHERE [codigo] = @codigo AND [Código Loja] = @Código_Loja
+DELETE FROM [ComboEstoque] WHERE [CODIGOCOMBO] = @Codigo AND [CODIGOLOJA] = @Loja
+DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = @Codigo AND [CODIGOLOJA] = @Loja
+DELETE FROM [Combo] WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Delete_Subgrupos]
-@codigo float = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Combo] WHERE [codigo] = @codigo
+DELETE FROM [ComboEstoque] WHERE [CODIGOCOMBO] = @Codigo AND [CODIGOLOJA] = @Loja
+DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = @Codigo AND [CODIGOLOJA] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Filtra_Grade_Codigo]
-@BuscaRapida decimal(18,4) = NULL,
-@Código_Loja int = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+SELECT [codigo] AS [Codigo], [Descricao], [ValorDesconto] FROM [Combo] WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Filtra_Grade_Descricao]
-@BuscaRapida varchar(255) = NULL,
-@Código_Loja int = NULL
+@Descricao varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+SELECT [codigo] AS [Codigo], [Descricao], [ValorDesconto] FROM [Combo] WHERE [Descricao] LIKE @Descricao AND [Código Loja] = @Loja ORDER BY [codigo]
 GO
 CREATE PROCEDURE [ComboProduto_Inserir_Registro]
-@Código_Loja int = NULL,
+@Loja int = NULL,
 @Descricao varchar(255) = NULL,
 @ValorDesconto decimal(18,4) = NULL,
-@Operador varchar(255) = NULL
+@Operador varchar(100) = NULL
 AS
-INSERT INTO [Combo] ([Código Loja], [Descricao], [ValorDesconto], [Operador]) VALUES (@Código_Loja, @Descricao, @ValorDesconto, @Operador)
+DECLARE @Codigo int
+SELECT @Codigo = ISNULL(MAX([codigo]), 0) + 1 FROM [Combo] WHERE [Código Loja] = @Loja
+INSERT INTO [Combo] ([codigo], [Código Loja], [Descricao], [ValorDesconto], [Operador], [DataAtualizacao]) VALUES (@Codigo, @Loja, @Descricao, @ValorDesconto, @Operador, GETDATE())
+SELECT @Codigo AS [codigo]
 GO
 CREATE PROCEDURE [ComboProduto_Inserir_Subgrupo]
-@CodigoComboEdicao decimal(18,4) = NULL,
-@codigoSubGrupo int = NULL,
-@Código_Loja int = NULL,
+@CodigoCombo int = NULL,
+@CodigoSubGrupo int = NULL,
+@Loja int = NULL,
 @QuantidadeItens decimal(18,4) = NULL
 AS
-INSERT INTO [Combo] ([codigoSubGrupo], [Código Loja], [QuantidadeItens]) VALUES (@codigoSubGrupo, @Código_Loja, @QuantidadeItens)
+INSERT INTO [ComboSubgrupo] ([CODIGOCOMBO], [CodigoSubGrupo], [CODIGOLOJA], [QuantidadeItens]) VALUES (@CodigoCombo, @CodigoSubGrupo, @Loja, @QuantidadeItens)
 GO
 CREATE PROCEDURE [ComboProduto_Inserir_Subgrupo_produto]
-@CodigoComboEdicao decimal(18,4) = NULL,
-@codigoSubGrupo int = NULL
+@CodigoCombo int = NULL,
+@CodigoSubGrupo int = NULL,
+@Loja int = NULL,
+@CodigoProduto decimal(18,4) = NULL
 AS
-INSERT INTO [Combo] ([codigoSubGrupo]) VALUES (@codigoSubGrupo)
+INSERT INTO [ComboEstoque] ([CODIGOCOMBO], [CodigoSubGrupo], [CODIGOLOJA], [CodigoEstoque], [Data Atualização]) VALUES (@CodigoCombo, @CodigoSubGrupo, @Loja, @CodigoProduto, GETDATE())
 GO
 CREATE PROCEDURE [ComboProduto_Seleciona_Codigo_Subgrupo]
-@codigoSubGrupo int = NULL
+@Subgrupo varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo] WHERE (@codigoSubGrupo IS NULL OR [codigoSubGrupo] = @codigoSubGrupo)
+SELECT [Código] AS [codigo] FROM [Grupo Subgrupo] WHERE [Descrição] = @Subgrupo AND [Grupo] = 'SUBGRUPO' AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Seleciona_Registro]
-@CodigoComboEdicao varchar(255) = NULL,
-@Código_Loja int = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT [codigo], [Descricao], [ValorDesconto], [Operador], [DataAtualizacao] FROM [Combo] WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Update_Registro]
-@CodigoComboEdicao decimal(18,4) = NULL,
-@Código_Loja int = NULL,
+@Codigo int = NULL,
+@Loja int = NULL,
 @Descricao varchar(255) = NULL,
 @ValorDesconto decimal(18,4) = NULL,
-@Operador varchar(255) = NULL
+@Operador varchar(100) = NULL
 AS
-UPDATE [Combo] SET [Descricao] = @Descricao, [ValorDesconto] = @ValorDesconto, [Operador] = @Operador WHERE [Código Loja] = @Código_Loja
+UPDATE [Combo] SET [Descricao] = @Descricao, [ValorDesconto] = @ValorDesconto, [Operador] = @Operador, [DataAtualizacao] = GETDATE() WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComissoesLocal_Insert]
 @ConfigAgenteCodigo varchar(255) = NULL,
@@ -8367,9 +8410,11 @@ AS
 UPDATE [Contas Fechadas] SET [Valor Desconto] = @Valor_Desconto, [ValorDescontoCombo] = @ValorDescontoCombo WHERE [Nº Cupom] = @Nº_Cupom AND [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega]
-@ConfigLojaPadrao decimal(18,4) = NULL
+@Loja int = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Contas Financeiras]
+SELECT [Código Conta] AS [CodigoConta], [Nome Conta] AS [NomeConta], [Conta Corrente] AS [ContaCorrente], [DigitoVerificadorContaCorrente] AS [DigitoContaCorrente], [CodigoConvenio] AS [Convenio], [DigitoConvenio], [Codigobanco] AS [CodigoBacen]
+FROM [Contas Financeiras] WHERE [Loja] = @Loja AND (ISNULL(@Filtro, '') = '' OR [Nome Conta] LIKE '%' + @Filtro + '%') ORDER BY [Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega_Grade]
 @Loja int = NULL
@@ -8378,86 +8423,102 @@ SELECT [Código Conta], [Nome Conta], [Agencia], [DigitoVerificadorAgencia], [No
 FROM [Contas Financeiras] WHERE [Loja] = @Loja ORDER BY [Código Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Delete_Registro]
-@Código_Conta int = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Contas Financeiras] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja
+DELETE FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Financeiras_Filtra_Grade_Numero]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Conta], [Nome Conta], [Agencia], [DigitoVerificadorAgencia], [Nome Agencia], [Conta Corrente], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Limite], [Código Conta] AS [IdContaFinanceira] FROM [Contas Financeiras]
+WHERE [Loja] = @Loja AND ((@Pesquisa = 'Código Conta' AND [Código Conta] = @BuscaRapida) OR (@Pesquisa = 'Limite' AND [Limite] = @BuscaRapida))
+ORDER BY [Código Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Conta], [Nome Conta], [Agencia], [DigitoVerificadorAgencia], [Nome Agencia], [Conta Corrente], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Limite], [Código Conta] AS [IdContaFinanceira] FROM [Contas Financeiras]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Nome Agencia' AND [Nome Agencia] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Nome Conta' AND [Nome Conta] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Agencia' AND [Agencia] = @BuscaRapida)
+  OR (@Pesquisa = 'Conta Corrente' AND [Conta Corrente] = @BuscaRapida))
+ORDER BY [Código Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Inserir_Registro]
-@Nome_Conta varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@p3 varchar(255) = NULL,
+@NomeConta varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
 @Loja int = NULL,
-@Limite varchar(255) = NULL,
-@Nome_Agencia varchar(255) = NULL,
-@CodAgencia varchar(255) = NULL,
-@Conta_Corrente varchar(255) = NULL,
-@Conta_Caixa int = NULL,
-@Código_Conta int = NULL,
-@ckbHabilitado bit = NULL,
-@CodigoConvenio int = NULL,
-@DigitoConvenio varchar(255) = NULL,
-@DigitoVerificadorAgencia varchar(255) = NULL,
-@DigitoVerificadorContaCorrente varchar(255) = NULL,
-@NomeFavorecido varchar(255) = NULL,
-@CpfCnpj varchar(255) = NULL,
-@Codigobanco int = NULL
+@Limite decimal(18,4) = NULL,
+@NomeAgencia varchar(100) = NULL,
+@Agencia varchar(10) = NULL,
+@ContaCorrente varchar(10) = NULL,
+@ContaCaixa bit = NULL,
+@CodigoConta int = NULL,
+@DebitoAutomatico bit = NULL,
+@CodigoConvenio varchar(20) = NULL,
+@DigitoConvenio varchar(100) = NULL,
+@DigitoVerificadorAgencia varchar(100) = NULL,
+@DigitoVerificadorContaCorrente varchar(100) = NULL,
+@NomeFavorecido varchar(100) = NULL,
+@CpfCnpj varchar(20) = NULL,
+@CodigoBanco varchar(20) = NULL
 AS
-INSERT INTO [Contas Financeiras] ([Nome Conta], [Operador], [Loja], [Limite], [Nome Agencia], [Conta Corrente], [Conta Caixa], [Código Conta], [CodigoConvenio], [DigitoConvenio], [DigitoVerificadorAgencia], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Codigobanco]) VALUES (@Nome_Conta, @Operador, @Loja, @Limite, @Nome_Agencia, @Conta_Corrente, @Conta_Caixa, @Código_Conta, @CodigoConvenio, @DigitoConvenio, @DigitoVerificadorAgencia, @DigitoVerificadorContaCorrente, @NomeFavorecido, @CpfCnpj, @Codigobanco)
+INSERT INTO [Contas Financeiras] ([Nome Conta], [Operador], [Data Atualização], [Loja], [Limite], [Nome Agencia], [Agencia], [Conta Corrente], [Conta Caixa], [Código Conta], [DebitoAutomatico], [CodigoConvenio], [DigitoConvenio], [DigitoVerificadorAgencia], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Codigobanco])
+VALUES (@NomeConta, @Operador, @DataAtualizacao, @Loja, @Limite, @NomeAgencia, @Agencia, @ContaCorrente, @ContaCaixa, @CodigoConta, @DebitoAutomatico, NULLIF(@CodigoConvenio, ''), @DigitoConvenio, @DigitoVerificadorAgencia, @DigitoVerificadorContaCorrente, @NomeFavorecido, @CpfCnpj, NULLIF(@CodigoBanco, ''))
 GO
 CREATE PROCEDURE [Contas_Financeiras_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL,
-@Maximo bit = NULL
+@Maximo bit = 0
 AS
-SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Maximo 1: the last account of the store
+IF @Maximo = 1
+SELECT @CodigoConta = MAX([Código Conta]) FROM [Contas Financeiras] WHERE [Loja] = @Loja
+SELECT * FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Financeiras_Update_Registro]
-@Código_Conta int = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL,
-@Nome_Conta varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@p5 varchar(255) = NULL,
-@Limite varchar(255) = NULL,
-@Nome_Agencia varchar(255) = NULL,
-@CodAgencia varchar(255) = NULL,
-@Conta_Corrente varchar(255) = NULL,
-@Conta_Caixa int = NULL,
-@ckbHabilitado bit = NULL,
-@CodigoConvenio int = NULL,
-@DigitoConvenio varchar(255) = NULL,
-@DigitoVerificadorAgencia varchar(255) = NULL,
-@DigitoVerificadorContaCorrente varchar(255) = NULL,
-@NomeFavorecido varchar(255) = NULL,
-@CpfCnpj varchar(255) = NULL,
-@Codigobanco int = NULL
+@NomeConta varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Limite decimal(18,4) = NULL,
+@NomeAgencia varchar(100) = NULL,
+@Agencia varchar(10) = NULL,
+@ContaCorrente varchar(10) = NULL,
+@ContaCaixa bit = NULL,
+@DebitoAutomatico bit = NULL,
+@CodigoConvenio varchar(20) = NULL,
+@DigitoConvenio varchar(100) = NULL,
+@DigitoVerificadorAgencia varchar(100) = NULL,
+@DigitoVerificadorContaCorrente varchar(100) = NULL,
+@NomeFavorecido varchar(100) = NULL,
+@CpfCnpj varchar(20) = NULL,
+@CodigoBanco varchar(20) = NULL
 AS
-UPDATE [Contas Financeiras] SET [Nome Conta] = @Nome_Conta, [Operador] = @Operador, [Limite] = @Limite, [Nome Agencia] = @Nome_Agencia, [Conta Corrente] = @Conta_Corrente, [Conta Caixa] = @Conta_Caixa, [DigitoConvenio] = @DigitoConvenio, [DigitoVerificadorAgencia] = @DigitoVerificadorAgencia, [DigitoVerificadorContaCorrente] = @DigitoVerificadorContaCorrente, [NomeFavorecido] = @NomeFavorecido, [CpfCnpj] = @CpfCnpj WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [CodigoConvenio] = @CodigoConvenio AND [Codigobanco] = @Codigobanco
+UPDATE [Contas Financeiras] SET [Nome Conta] = @NomeConta, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao, [Limite] = @Limite, [Nome Agencia] = @NomeAgencia, [Agencia] = @Agencia, [Conta Corrente] = @ContaCorrente, [Conta Caixa] = @ContaCaixa, [DebitoAutomatico] = @DebitoAutomatico, [CodigoConvenio] = NULLIF(@CodigoConvenio, ''), [DigitoConvenio] = @DigitoConvenio, [DigitoVerificadorAgencia] = @DigitoVerificadorAgencia, [DigitoVerificadorContaCorrente] = @DigitoVerificadorContaCorrente, [NomeFavorecido] = @NomeFavorecido, [CpfCnpj] = @CpfCnpj, [Codigobanco] = NULLIF(@CodigoBanco, '')
+WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Financeiras_Verifica_Codigo_Existente]
-@Código_Conta int = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas Financeiras] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Conta] FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_Credores]
-@TextoNulo varchar(255) = NULL
+@TipoLista varchar(20) = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Contas a Pagar]
+-- unused: @TipoLista (the screens always send 'TextoNulo')
+SELECT [Nome Fornecedor] AS [Credor], [Código Fornecedor] AS [Código], [CGC] AS [CNPJ], [Inscrição Estadual] AS [Inscrição], [Estado], [DDD], [Telefone], [Contato], [Plano de Contas], [Plano de Contas 2]
+FROM [Fornecedores] WHERE (ISNULL(@Filtro, '') = '' OR [Nome Fornecedor] LIKE '%' + @Filtro + '%') ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_Grade]
 @Loja int = NULL
@@ -8466,108 +8527,129 @@ SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histór
 FROM [Contas a Pagar] WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_1]
-@TextoNulo varchar(255) = NULL
+@TipoLista varchar(20) = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Contas a Pagar]
+-- unused: @TipoLista (the screens always send 'TextoNulo')
+SELECT [Nome Conta] AS [Plano de Contas 1], [Código Conta], [Grupo DRE] FROM [Plano de Contas] WHERE [Número Plano] = 1 AND (ISNULL(@Filtro, '') = '' OR [Nome Conta] LIKE '%' + @Filtro + '%') ORDER BY [Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_2]
-@TextoNulo varchar(255) = NULL
+@TipoLista varchar(20) = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Contas a Pagar]
+-- unused: @TipoLista (the screens always send 'TextoNulo')
+SELECT P2.[Nome Conta] AS [Plano 2], P1.[Nome Conta] AS [Plano 1], P2.[Código Conta] FROM [Plano de Contas] P2 LEFT JOIN [Plano de Contas] P1 ON P1.[Código Conta] = P2.[Plano 1]
+WHERE P2.[Número Plano] = 2 AND (ISNULL(@Filtro, '') = '' OR P2.[Nome Conta] LIKE '%' + @Filtro + '%') ORDER BY P1.[Nome Conta], P2.[Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_2_de_plano1]
-@TextoNulo varchar(255) = NULL
+@TipoLista varchar(20) = NULL,
+@Plano1 varchar(255) = NULL
 AS
-SELECT * FROM [Contas a Pagar]
+-- unused: @TipoLista (the screens always send 'TextoNulo')
+SELECT P2.[Nome Conta] AS [Plano 2], P1.[Nome Conta] AS [Plano 1], P2.[Código Conta] FROM [Plano de Contas] P2 INNER JOIN [Plano de Contas] P1 ON P1.[Código Conta] = P2.[Plano 1]
+WHERE P2.[Número Plano] = 2 AND P1.[Nome Conta] = @Plano1 ORDER BY P2.[Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Pagar_Delete_Registro]
-@N_Controle datetime = NULL,
+@NumeroControle int = NULL,
 @Loja int = NULL,
 @Deletado bit = NULL,
-@Operador varchar(255) = NULL,
-@DataDel datetime = NULL,
-@MotivoDel varchar(255) = NULL
+@OperadorDelete varchar(100) = NULL,
+@DataDelete datetime = NULL,
+@MotivoDelete varchar(255) = NULL
 AS
-DELETE FROM [Contas a Pagar] WHERE [N Controle] = @N_Controle AND [Loja] = @Loja AND [Deletado] = @Deletado AND [Operador] = @Operador
+-- the account stays, marked deleted with who, when and why
+UPDATE [Contas a Pagar] SET [Deletado] = @Deletado, [Operador Delete] = @OperadorDelete, [Data Delete] = @DataDelete, [Motivo Delete] = @MotivoDelete
+WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Existe]
-@Credor varchar(255) = NULL,
-@DataVcto datetime = NULL,
+@Credor varchar(100) = NULL,
+@DataVencimento datetime = NULL,
 @Valor decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [N Controle] FROM [Contas a Pagar]
+WHERE [Credor] = @Credor AND [Data Vencimento] = @DataVencimento AND [Valor] = @Valor AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Contas_Pagar_Filtra_DataVencimento]
-@Condicao datetime = NULL,
-@Condicao2 datetime = NULL,
+@DataInicial datetime = NULL,
+@DataFinal datetime = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Atualização] BETWEEN @Condicao AND @Condicao2
+SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histórico1], [Plano de Contas], [Plano de Contas2], [N Documento], [Data Emissão], [Valor Pagamento], [Data Pagamento] FROM [Contas a Pagar]
+WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 AND [Data Vencimento] >= @DataInicial AND [Data Vencimento] < DATEADD(day, 1, @DataFinal)
+ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histórico1], [Plano de Contas], [Plano de Contas2], [N Documento], [Data Emissão], [Valor Pagamento], [Data Pagamento] FROM [Contas a Pagar]
+WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+AND ((@Pesquisa = 'Nº Controle' AND [N Controle] = @BuscaRapida) OR (@Pesquisa = 'Valor' AND [Valor] = @BuscaRapida))
+ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histórico1], [Plano de Contas], [Plano de Contas2], [N Documento], [Data Emissão], [Valor Pagamento], [Data Pagamento] FROM [Contas a Pagar]
+WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+AND ((@Pesquisa = 'Credor' AND [Credor] LIKE @BuscaRapida) OR (@Pesquisa = 'Histórico' AND [Histórico1] LIKE @BuscaRapida) OR (@Pesquisa = 'Nº Documento' AND [N Documento] LIKE @BuscaRapida))
+ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Inserir_Registro_01_28]
-@GUID varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Emissao datetime = NULL,
-@ValidaFimSemana datetime = NULL,
-@Credor varchar(255) = NULL,
+@GUID varchar(50) = NULL,
+@Operador varchar(100) = NULL,
+@DataEmissao datetime = NULL,
+@DataVencimento datetime = NULL,
+@Credor varchar(100) = NULL,
 @Valor decimal(18,4) = NULL,
-@p7 varchar(255) = NULL,
-@N_Documento varchar(255) = NULL,
-@Investimento varchar(255) = NULL,
-@CodigoBarra varchar(255) = NULL,
-@PlanoConta1 varchar(255) = NULL,
-@PlanoConta2 varchar(255) = NULL,
+@Banco varchar(100) = NULL,
+@NumeroDocumento varchar(100) = NULL,
+@Investimento bit = NULL,
+@CodigoBarras varchar(100) = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
 @Historico varchar(255) = NULL,
 @Loja int = NULL,
 @Compra bit = NULL,
-@NumeroPedido decimal(18,4) = NULL,
-@Frete decimal(18,4) = NULL,
-@CNPJ varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@UF varchar(255) = NULL,
-@Modelo_NF varchar(255) = NULL,
-@Serie_NF varchar(255) = NULL,
-@Subserie_NF varchar(255) = NULL,
-@CFOP varchar(255) = NULL,
-@Base_Calculo_ICMS decimal(18,4) = NULL,
-@Isenta_ou_nao_Tributada bit = NULL,
+@NumeroPedido int = NULL,
+@Frete bit = NULL,
+@CNPJ varchar(20) = NULL,
+@IE varchar(20) = NULL,
+@UF varchar(2) = NULL,
+@ModeloNF varchar(100) = NULL,
+@SerieNF varchar(100) = NULL,
+@SubserieNF varchar(100) = NULL,
+@CFOP varchar(100) = NULL,
+@BaseCalculoICMS decimal(18,4) = NULL,
+@IsentaNaoTributada decimal(18,4) = NULL,
 @OutrasDespesas decimal(18,4) = NULL,
-@Modalidade_Frete varchar(255) = NULL,
-@Valor_ICMS decimal(18,4) = NULL,
-@N_Controle_Recebimento int = NULL
+@ModalidadeFrete varchar(100) = NULL,
+@ValorICMS decimal(18,4) = NULL,
+@NumeroControleRecebimento int = NULL
 AS
-INSERT INTO [Contas a Pagar] ([GUID], [Operador], [Data Emissão], [Data Vencimento], [Credor], [Valor], [Banco], [N Documento], [Investimento], [Código Barras], [Plano de Contas], [Plano de Contas2], [Histórico1], [Loja], [Compra], [Nº Pedido], [Frete], [CNPJ], [IE], [UF], [Modelo NF], [Serie NF], [Subserie NF], [CFOP], [Base Calculo ICMS], [Isenta ou nao-Tributada], [Modalidade Frete], [Valor ICMS], [N Controle Recebimento]) VALUES (@GUID, @Operador, @Emissao, @ValidaFimSemana, @Credor, @Valor, @p7, @N_Documento, @Investimento, @CodigoBarra, @PlanoConta1, @PlanoConta2, @Historico, @Loja, @Compra, @NumeroPedido, @Frete, @CNPJ, @IE, @UF, @Modelo_NF, @Serie_NF, @Subserie_NF, @CFOP, @Base_Calculo_ICMS, @Isenta_ou_nao_Tributada, @Modalidade_Frete, @Valor_ICMS, @N_Controle_Recebimento)
+INSERT INTO [Contas a Pagar] ([GUID], [Operador], [Data Emissão], [Data Vencimento], [Credor], [Valor], [Banco], [N Documento], [Investimento], [Código Barras], [Plano de Contas], [Plano de Contas2], [Histórico1], [Loja], [Compra], [Nº Pedido], [Frete], [CNPJ], [IE], [UF], [Modelo NF], [Serie NF], [Subserie NF], [CFOP], [Base Calculo ICMS], [Isenta ou nao-Tributada], [Outras], [Modalidade Frete], [Valor ICMS], [N Controle Recebimento], [Data Registro], [Data Atualização], [Pagamento], [Deletado])
+VALUES (@GUID, @Operador, @DataEmissao, @DataVencimento, @Credor, @Valor, @Banco, @NumeroDocumento, @Investimento, @CodigoBarras, @PlanoContas1, @PlanoContas2, @Historico, @Loja, @Compra, @NumeroPedido, @Frete, @CNPJ, @IE, @UF, @ModeloNF, @SerieNF, @SubserieNF, @CFOP, @BaseCalculoICMS, @IsentaNaoTributada, @OutrasDespesas, @ModalidadeFrete, @ValorICMS, @NumeroControleRecebimento, GETDATE(), GETDATE(), 0, 0)
 GO
 CREATE PROCEDURE [Contas_Pagar_Pagamento]
-@N_Controle datetime = NULL,
+@NumeroControle int = NULL,
 @Loja int = NULL,
 @Pagamento bit = NULL,
-@DataPgto datetime = NULL,
-@ValorPgto decimal(18,4) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Histórico1 varchar(255) = NULL,
-@ContaFinanceira decimal(18,4) = NULL,
-@Cheque varchar(255) = NULL,
-@EmissaoPgto datetime = NULL,
-@Multiplo bit = NULL
+@DataPagamento datetime = NULL,
+@ValorPagamento decimal(18,4) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@Historico varchar(255) = NULL,
+@CodigoContaFinanceira int = NULL,
+@Cheque varchar(100) = NULL,
+@EmissaoPagamento datetime = NULL,
+@PagamentoMultiplo bit = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Atualização] BETWEEN @DataPgto AND @EmissaoPgto
+UPDATE [Contas a Pagar] SET [Pagamento] = @Pagamento, [Data Pagamento] = @DataPagamento, [Valor Pagamento] = @ValorPagamento, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Histórico1] = @Historico, [Código Conta] = @CodigoContaFinanceira, [Cheque] = @Cheque, [Emissão Pagamento] = @EmissaoPagamento, [Pagamento Multiplo] = @PagamentoMultiplo
+WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Pagamento_Seleciona_Contas_Bancarias]
 @Loja int = NULL
@@ -8575,48 +8657,49 @@ AS
 SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Contas_Pagar_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL,
+@NumeroControle int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Contas a Pagar] WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL,
+@GUID varchar(50) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Contas a Pagar] WHERE [GUID] = @GUID AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Update_Registro_01_28]
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Data_Emissão datetime = NULL,
-@DataVcto datetime = NULL,
-@Credor varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@DataEmissao datetime = NULL,
+@DataVencimento datetime = NULL,
+@Credor varchar(100) = NULL,
 @Valor decimal(18,4) = NULL,
-@Banco varchar(255) = NULL,
-@N_Documento varchar(255) = NULL,
-@Investimento varchar(255) = NULL,
-@Código_Barras float = NULL,
-@PlanoContas1 varchar(255) = NULL,
-@Plano_de_Contas2 varchar(255) = NULL,
+@Banco varchar(100) = NULL,
+@NumeroDocumento varchar(100) = NULL,
+@Investimento bit = NULL,
+@CodigoBarras varchar(100) = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
 @Historico varchar(255) = NULL,
-@NumeroControle decimal(18,4) = NULL,
+@NumeroControle int = NULL,
 @Loja int = NULL,
-@Frete decimal(18,4) = NULL,
-@CNPJ varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@UF varchar(255) = NULL,
-@Modelo_NF varchar(255) = NULL,
-@Serie_NF varchar(255) = NULL,
-@Subserie_NF varchar(255) = NULL,
-@CFOP varchar(255) = NULL,
-@Base_Calculo_ICMS decimal(18,4) = NULL,
-@Isenta decimal(18,4) = NULL,
-@Outras varchar(255) = NULL,
-@Modalidade decimal(18,4) = NULL,
-@Valor_ICMS decimal(18,4) = NULL
+@Frete bit = NULL,
+@CNPJ varchar(20) = NULL,
+@IE varchar(20) = NULL,
+@UF varchar(2) = NULL,
+@ModeloNF varchar(100) = NULL,
+@SerieNF varchar(100) = NULL,
+@SubserieNF varchar(100) = NULL,
+@CFOP varchar(100) = NULL,
+@BaseCalculoICMS decimal(18,4) = NULL,
+@IsentaNaoTributada decimal(18,4) = NULL,
+@OutrasDespesas decimal(18,4) = NULL,
+@ModalidadeFrete varchar(100) = NULL,
+@ValorICMS decimal(18,4) = NULL
 AS
-UPDATE [Contas a Pagar] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Data Emissão] = @Data_Emissão, [Credor] = @Credor, [Valor] = @Valor, [Banco] = @Banco, [N Documento] = @N_Documento, [Investimento] = @Investimento, [Plano de Contas2] = @Plano_de_Contas2, [Frete] = @Frete, [CNPJ] = @CNPJ, [IE] = @IE, [UF] = @UF, [Modelo NF] = @Modelo_NF, [Serie NF] = @Serie_NF, [Subserie NF] = @Subserie_NF, [CFOP] = @CFOP, [Base Calculo ICMS] = @Base_Calculo_ICMS, [Outras] = @Outras, [Valor ICMS] = @Valor_ICMS WHERE [Código Barras] = @Código_Barras AND [Loja] = @Loja
+UPDATE [Contas a Pagar] SET [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Data Emissão] = @DataEmissao, [Data Vencimento] = @DataVencimento, [Credor] = @Credor, [Valor] = @Valor, [Banco] = @Banco, [N Documento] = @NumeroDocumento, [Investimento] = @Investimento, [Código Barras] = @CodigoBarras, [Plano de Contas] = @PlanoContas1, [Plano de Contas2] = @PlanoContas2, [Histórico1] = @Historico, [Frete] = @Frete, [CNPJ] = @CNPJ, [IE] = @IE, [UF] = @UF, [Modelo NF] = @ModeloNF, [Serie NF] = @SerieNF, [Subserie NF] = @SubserieNF, [CFOP] = @CFOP, [Base Calculo ICMS] = @BaseCalculoICMS, [Isenta ou nao-Tributada] = @IsentaNaoTributada, [Outras] = @OutrasDespesas, [Modalidade Frete] = @ModalidadeFrete, [Valor ICMS] = @ValorICMS
+WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Reimpressas_Inserir]
 @Cupom decimal(18,4) = NULL,
@@ -8640,9 +8723,11 @@ AS
 SELECT * FROM [Contas Fechadas] WHERE [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [ContasFinanceiras_Carrega_BancosBacen]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Contas Financeiras]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Codigo], [Descricao] FROM [BancosBacen] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Descricao] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Controle_Tablita_Carrega_Grade_Funcionario]
 AS
@@ -8814,8 +8899,9 @@ AS
 SELECT * FROM [Descontos Tipos]
 GO
 CREATE PROCEDURE [Descontos_Tipos_Deleta_Registro]
+@CodigoDesconto decimal(18,4) = NULL
 AS
-DELETE FROM [Descontos Tipos]
+DELETE FROM [Descontos Tipos] WHERE [Código Desconto] = @CodigoDesconto
 GO
 CREATE PROCEDURE [Descontos_Tipos_Filtra_Grade_Booleano]
 @p1 bit = NULL,
@@ -9147,55 +9233,65 @@ AS
 SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro] WHERE [Loja] = @Loja ORDER BY [Código Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Deleta_Produto]
-@Código_Produto float = NULL,
-@GetRowCellDisplayText varchar(255) = NULL,
+@CodigoProduto float = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Estoque Auxiliar] WHERE [Código Produto] = @Código_Produto AND [Loja] = @Loja
+DELETE FROM [Estoque Auxiliar] WHERE [Código Produto] = @CodigoProduto AND [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Delete_Registro]
-@Código_Estoque decimal(18,4) = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Estoque Auxiliar] WHERE [Código Estoque] = @Código_Estoque AND [Loja] = @Loja
+DELETE FROM [Estoque Auxiliar] WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
+DELETE FROM [Estoque Cadastro] WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Filtra_Grade_Numero]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque Auxiliar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the only numeric criterion is the stock's code)
+SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro] WHERE [Loja] = @Loja AND [Código Estoque] = @BuscaRapida ORDER BY [Código Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque Auxiliar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the only text criterion is Nome Estoque)
+SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro]
+WHERE [Loja] = @Loja AND [Nome Estoque] LIKE @BuscaRapida
+ORDER BY [Código Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Inserir_Registro]
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Nome_Estoque varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NomeEstoque varchar(100) = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Estoque Auxiliar] ([Data Atualização], [Operador], [Nome Estoque], [Loja]) VALUES (@Data_Atualização, @Operador, @Nome_Estoque, @Loja)
+DECLARE @CodigoEstoque decimal(18,4)
+SELECT @CodigoEstoque = ISNULL(MAX([Código Estoque]), 0) + 1 FROM [Estoque Cadastro] WHERE [Loja] = @Loja
+INSERT INTO [Estoque Cadastro] ([Código Estoque], [Nome Estoque], [Loja], [Operador], [Data Atualização]) VALUES (@CodigoEstoque, @NomeEstoque, @Loja, @Operador, @DataAtualizacao)
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Seleciona_Registro]
-@Código int = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL,
-@Maximo bit = NULL
+@Maximo bit = 0
 AS
-SELECT * FROM [Estoque Auxiliar] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- @Maximo 1: the last stock saved in the store
+IF @Maximo = 1
+SELECT @CodigoEstoque = MAX([Código Estoque]) FROM [Estoque Cadastro] WHERE [Loja] = @Loja
+SELECT * FROM [Estoque Cadastro] WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Update_Registro]
-@Código_Estoque decimal(18,4) = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Nome_Estoque varchar(255) = NULL
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NomeEstoque varchar(100) = NULL
 AS
-UPDATE [Estoque Auxiliar] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Nome Estoque] = @Nome_Estoque WHERE [Código Estoque] = @Código_Estoque AND [Loja] = @Loja
+UPDATE [Estoque Cadastro] SET [Nome Estoque] = @NomeEstoque, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Baixa_Estoque]
 @COD_PROD varchar(255) = NULL,
@@ -10419,57 +10515,63 @@ SELECT [Código], [Grupo], [Descrição], [Operador], [Exibir na Venda], [Pedido
 FROM [Grupo Subgrupo] WHERE [Loja] = @Loja ORDER BY [Grupo], [Ordem], [Descrição]
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Delete_Registro]
-@Código int = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Grupo Subgrupo] WHERE [Código] = @Código
+DELETE FROM [Grupo Subgrupo] WHERE [Código] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Grupo Subgrupo]
+SELECT [Código], [Grupo], [Descrição], [Operador], [Exibir na Venda], [Pedido Completo], [Ordem]
+FROM [Grupo Subgrupo]
+WHERE [Loja] = @Loja AND ((@Pesquisa = 'Descrição' AND [Descrição] LIKE @BuscaRapida) OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida))
+ORDER BY [Grupo], [Ordem], [Descrição]
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Inserir_Registro]
-@stringSQLInsert varchar(255) = NULL,
-@FERRAMENTAS varchar(255) = NULL,
-@tabelaConsulta varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@C_Texto varchar(255) = NULL,
-@NewGuid varchar(255) = NULL,
-@tabelaConsulta2 varchar(255) = NULL,
-@p8 varchar(255) = NULL,
-@p9 bit = NULL,
-@p10 decimal(18,4) = NULL,
-@p11 bit = NULL
+@Descricao varchar(255) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Tipo varchar(100) = NULL,
+@GUID varchar(50) = NULL,
+@Loja int = NULL,
+@ExibirNaVenda bit = NULL,
+@Ordem int = NULL,
+@PedidoCompleto bit = NULL,
+@CodigoFase varchar(20) = NULL
 AS
-INSERT INTO [Grupo Subgrupo] ([Data Atualização]) VALUES (@Data_Atualização)
+-- @Tipo: GRUPO or SUBGRUPO, kept in [Grupo]
+INSERT INTO [Grupo Subgrupo] ([Descrição], [Operador], [Data Atualização], [Grupo], [GUID], [Loja], [Exibir na Venda], [Ordem], [Pedido Completo], [CodigoFase])
+VALUES (@Descricao, @Operador, @DataAtualizacao, @Tipo, @GUID, @Loja, @ExibirNaVenda, @Ordem, @PedidoCompleto, NULLIF(@CodigoFase, ''))
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Seleciona_Registro]
-@Código int = NULL,
+@Codigo int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Grupo Subgrupo] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Grupo Subgrupo] WHERE [Código] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Seleciona_Registro_GUID]
-@Código int = NULL,
+@GUID varchar(50) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Grupo Subgrupo] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Grupo Subgrupo] WHERE [GUID] = @GUID AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Update_Registro]
-@Descrição varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Grupo varchar(255) = NULL,
-@SUBGRUPO varchar(255) = NULL,
-@Código int = NULL,
+@Descricao varchar(255) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Tipo varchar(100) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL,
-@Exibir bit = NULL,
+@ExibirNaVenda bit = NULL,
 @Ordem int = NULL,
-@Pedido_Completo bit = NULL,
-@CodigoFase int = NULL
+@PedidoCompleto bit = NULL,
+@CodigoFase varchar(20) = NULL
 AS
-UPDATE [Grupo Subgrupo] SET [Descrição] = @Descrição, [Operador] = @Operador, [Data Atualização] = @Data_Atualização, [Grupo] = @Grupo, [Ordem] = @Ordem, [Pedido Completo] = @Pedido_Completo WHERE [Código] = @Código AND [Loja] = @Loja AND [CodigoFase] = @CodigoFase
+UPDATE [Grupo Subgrupo] SET [Descrição] = @Descricao, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao, [Grupo] = @Tipo, [Exibir na Venda] = @ExibirNaVenda, [Ordem] = @Ordem, [Pedido Completo] = @PedidoCompleto, [CodigoFase] = NULLIF(@CodigoFase, '')
+WHERE [Código] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Imprime_Monitor_Insert]
 @item_Codigo int = NULL,
@@ -10536,61 +10638,61 @@ SELECT [CodigoIntegracao], [NomeIntegracao], [Comissao], [TipoComissao], [GerarC
 FROM [IntegracaoPedidosOnline] WHERE [Loja] = @Loja ORDER BY [CodigoIntegracao]
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Delete_Registro]
-@Codigo decimal(18,4) = NULL,
+@CodigoIntegracao int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [IntegracaoPedidosOnline] WHERE [Loja] = @Loja
+DELETE FROM [IntegracaoPedidosOnline] WHERE [CodigoIntegracao] = @CodigoIntegracao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(100) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [IntegracaoPedidosOnline] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [CodigoIntegracao], [NomeIntegracao], [Comissao], [TipoComissao], [GerarContasAPagar], [DiaMesFechamentoFatura], [DiaMesVencimento] FROM [IntegracaoPedidosOnline]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Código' AND [CodigoIntegracao] = @BuscaRapida)
+  OR (@Pesquisa = 'Nome Integração' AND [NomeIntegracao] LIKE '%' + @BuscaRapida + '%')
+  OR (@Pesquisa = 'Dia Fechamento' AND [DiaMesFechamentoFatura] = @BuscaRapida)
+  OR (@Pesquisa = 'Dia Vencimento' AND [DiaMesVencimento] = @BuscaRapida))
+ORDER BY [CodigoIntegracao]
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Inserir_Registro]
-@Codigo decimal(18,4) = NULL,
-@NomeIntegracao varchar(255) = NULL,
+@CodigoIntegracao int = NULL,
+@NomeIntegracao varchar(100) = NULL,
 @GerarContasAPagar bit = NULL,
-@TipoComissao varchar(255) = NULL,
+@TipoComissao varchar(20) = NULL,
 @Comissao decimal(18,4) = NULL,
 @DiaMesFechamentoFatura int = NULL,
 @DiaMesVencimento int = NULL,
-@null varchar(255) = NULL,
-@null2 varchar(255) = NULL,
-@null3 varchar(255) = NULL,
-@null4 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL
 AS
-INSERT INTO [IntegracaoPedidosOnline] ([NomeIntegracao], [GerarContasAPagar], [TipoComissao], [Comissao], [DiaMesFechamentoFatura], [DiaMesVencimento], [Operador], [Loja]) VALUES (@NomeIntegracao, @GerarContasAPagar, @TipoComissao, @Comissao, @DiaMesFechamentoFatura, @DiaMesVencimento, @Operador, @Loja)
+INSERT INTO [IntegracaoPedidosOnline] ([CodigoIntegracao], [NomeIntegracao], [GerarContasAPagar], [TipoComissao], [Comissao], [DiaMesFechamentoFatura], [DiaMesVencimento], [Operador], [DataAtualizacao], [Loja], [Plano Contas 1], [Plano Contas 2])
+VALUES (@CodigoIntegracao, @NomeIntegracao, @GerarContasAPagar, @TipoComissao, @Comissao, @DiaMesFechamentoFatura, @DiaMesVencimento, @Operador, GETDATE(), @Loja, @PlanoContas1, @PlanoContas2)
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL,
+@CodigoIntegracao int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [IntegracaoPedidosOnline] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [IntegracaoPedidosOnline] WHERE [CodigoIntegracao] = @CodigoIntegracao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Update_Registro]
-@Codigo decimal(18,4) = NULL,
-@NomeIntegracao varchar(255) = NULL,
+@CodigoIntegracao int = NULL,
+@NomeIntegracao varchar(100) = NULL,
 @GerarContasAPagar bit = NULL,
-@TipoComissao varchar(255) = NULL,
+@TipoComissao varchar(20) = NULL,
 @Comissao decimal(18,4) = NULL,
 @DiaMesFechamentoFatura int = NULL,
 @DiaMesVencimento int = NULL,
-@null varchar(255) = NULL,
-@null2 varchar(255) = NULL,
-@null3 varchar(255) = NULL,
-@null4 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL
 AS
-UPDATE [IntegracaoPedidosOnline] SET [NomeIntegracao] = @NomeIntegracao, [GerarContasAPagar] = @GerarContasAPagar, [TipoComissao] = @TipoComissao, [Comissao] = @Comissao, [DiaMesFechamentoFatura] = @DiaMesFechamentoFatura, [DiaMesVencimento] = @DiaMesVencimento, [Operador] = @Operador WHERE [Loja] = @Loja
+UPDATE [IntegracaoPedidosOnline] SET [NomeIntegracao] = @NomeIntegracao, [GerarContasAPagar] = @GerarContasAPagar, [TipoComissao] = @TipoComissao, [Comissao] = @Comissao, [DiaMesFechamentoFatura] = @DiaMesFechamentoFatura, [DiaMesVencimento] = @DiaMesVencimento, [Operador] = @Operador, [DataAtualizacao] = GETDATE(), [Plano Contas 1] = @PlanoContas1, [Plano Contas 2] = @PlanoContas2
+WHERE [CodigoIntegracao] = @CodigoIntegracao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Inventario_Fechamento_Carrega_Grade]
 AS
@@ -10686,9 +10788,11 @@ AS
 DELETE FROM [Contas Fechadas]
 GO
 CREATE PROCEDURE [Lista_Classificacao_Pontos_Franquia]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Pontos Franquia]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto] FROM [Motivos Pontos Franquia] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código Motivo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome Motivo] LIKE '%' + @Filtro + '%') ORDER BY [Código Motivo]
 GO
 CREATE PROCEDURE [Livro_Caixa_Carrega_Grade]
 @NomeConta decimal(18,4) = NULL,
@@ -11022,10 +11126,11 @@ AS
 SELECT * FROM [Lojas] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [Lojas_Seleciona_Ambiente]
-@CodigoLoja int = 0
+@CodigoLoja int = 0,
+@Filtro varchar(255) = ''
 AS
 -- @CodigoLoja 0: the environments of every store
-SELECT DISTINCT [Ambiente] FROM [Lojas] WHERE [Ambiente] IS NOT NULL AND (ISNULL(@CodigoLoja, 0) = 0 OR [Código Loja] = @CodigoLoja) ORDER BY [Ambiente]
+SELECT DISTINCT [Ambiente] FROM [Lojas] WHERE [Ambiente] IS NOT NULL AND (ISNULL(@CodigoLoja, 0) = 0 OR [Código Loja] = @CodigoLoja) AND (ISNULL(@Filtro, '') = '' OR [Ambiente] LIKE '%' + @Filtro + '%') ORDER BY [Ambiente]
 GO
 CREATE PROCEDURE [Lojas_Seleciona_Registro]
 @CodigoLoja int = NULL
@@ -11103,17 +11208,28 @@ AS
 SELECT * FROM [Lojas]
 GO
 CREATE PROCEDURE [Mapa_Resumo_Delete]
+@ID int = NULL
 AS
-DELETE FROM [Mapa Resumo]
+DELETE FROM [Mapa Resumo] WHERE [ID] = @ID
 GO
 CREATE PROCEDURE [Mapa_Resumo_Filter]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL,
-@p3 varchar(255) = NULL,
-@p4 varchar(255) = NULL,
-@Código_Loja int = NULL
+@Pesquisa varchar(100) = NULL,
+@Numero int = NULL,
+@Texto varchar(255) = NULL,
+@Data datetime = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Mapa Resumo] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+-- @Pesquisa picks the criterion: a number (CRZ, Nº Caixa, Nº ECF), a date (Data Movimento) or a text (Marca ECF, Nº Série ECF)
+SELECT [Data Movimento], [Nº Serie ECF], [Nº ECF], [Marca ECF], [Modelo ECF], [Tipo ECF], [COO], [CRO], [CRZ], [Data/Hora Emissao Z], [Nº Caixa], [ID]
+FROM [Mapa Resumo]
+WHERE [Código Loja] = @Loja
+AND ((@Pesquisa = 'CRZ' AND [CRZ] = @Numero)
+  OR (@Pesquisa = 'Nº Caixa' AND [Nº Caixa] = @Numero)
+  OR (@Pesquisa = 'Nº ECF' AND [Nº ECF] = @Numero)
+  OR (@Pesquisa = 'Data Movimento' AND [Data Movimento] >= @Data AND [Data Movimento] < DATEADD(day, 1, @Data))
+  OR (@Pesquisa = 'Marca ECF' AND [Marca ECF] LIKE @Texto)
+  OR (@Pesquisa = 'Nº Série ECF' AND [Nº Serie ECF] LIKE @Texto))
+ORDER BY [Data Movimento] DESC, [ID] DESC
 GO
 CREATE PROCEDURE [Mapa_Resumo_Insert]
 @ConfigDiaECF datetime = NULL,
@@ -11134,10 +11250,11 @@ SELECT [Data Movimento], [Nº Serie ECF], [Nº ECF], [Marca ECF], [Modelo ECF], 
 FROM [Mapa Resumo] WHERE [Código Loja] = @Loja ORDER BY [Data Movimento] DESC, [ID] DESC
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select_Um]
-@Codigo varchar(255) = NULL,
-@p2 bit = NULL
+@Codigo varchar(50) = NULL,
+@PorGUID bit = 0
 AS
-SELECT * FROM [Mapa Resumo]
+-- @PorGUID 1: @Codigo is the row's GUID, 0: its ID
+SELECT * FROM [Mapa Resumo] WHERE (@PorGUID = 1 AND [GUID] = @Codigo) OR (@PorGUID = 0 AND [ID] = @Codigo)
 GO
 CREATE PROCEDURE [Mapa_Resumo_Update]
 @ID int = NULL,
@@ -12669,65 +12786,74 @@ AS
 SELECT * FROM [ProdutoHappyHour]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('5', '6', '7') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) ORDER BY [Código CFOP]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('5', '6', '7') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CFOP] LIKE '%' + @Filtro + '%') ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP_ENTRADA]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('1', '2', '3') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) ORDER BY [Código CFOP]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('1', '2', '3') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CFOP] LIKE '%' + @Filtro + '%') ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP_ENTRADA_MERC]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT(REPLACE([Código CFOP], '.', ''), 2) IN ('11', '21', '31') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) ORDER BY [Código CFOP]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT(REPLACE([Código CFOP], '.', ''), 2) IN ('11', '21', '31') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CFOP] LIKE '%' + @Filtro + '%') ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CodServicoAbrasf]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Codigo], [DESCRICAO] FROM [CodServicoAbrasf] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) ORDER BY [Codigo]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Codigo], [DESCRICAO] FROM [CodServicoAbrasf] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST]
 @Codigo varchar(20) = '0',
-@CSOSN bit = 0
+@CSOSN bit = 0,
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list; @CSOSN 1: the CSOSN codes, 0: the CST codes
+-- @Codigo 0: the whole list; @CSOSN 1: the CSOSN codes, 0: the CST codes; @Filtro: text the name contains
 SELECT [Código CST], [Nome CST] FROM [CST]
-WHERE ISNULL([CSOSN_Entrada], 0) = @CSOSN AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo)
+WHERE ISNULL([CSOSN_Entrada], 0) = @CSOSN AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%')
 ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_COFINS_ENTRADA]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CST], [Nome CST] FROM [CST COFINS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CST], [Nome CST] FROM [CST COFINS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_CONFIS]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CST], [Nome CST] FROM [CST COFINS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CST], [Nome CST] FROM [CST COFINS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CST], [Nome CST] FROM [CST PIS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CST], [Nome CST] FROM [CST PIS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS_COFINS_NFE]
 AS
 SELECT * FROM [Produto]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS_ENTRADA]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Código CST], [Nome CST] FROM [CST PIS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CST], [Nome CST] FROM [CST PIS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Estoque_Auxiliar]
 @Produto varchar(255) = NULL,
@@ -12742,52 +12868,59 @@ SELECT [Código Produto], [Nome Produto], [Grupo], [Subgrupo], [Quantidade Estoq
 FROM [Estoque] WHERE [Loja] = @Loja ORDER BY [Código Produto]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Grupos]
-@Loja int = NULL
+@Loja int = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT DISTINCT [Grupo] FROM [Grupo Subgrupo] WHERE [Loja] = @Loja AND [Grupo] IS NOT NULL ORDER BY [Grupo]
+SELECT [Descrição] AS [Grupo], [Código] FROM [Grupo Subgrupo] WHERE [Loja] = @Loja AND [Grupo] = 'GRUPO' AND (ISNULL(@Filtro, '') = '' OR [Descrição] LIKE '%' + @Filtro + '%') ORDER BY [Descrição]
 GO
 CREATE PROCEDURE [Produtos_Carrega_IndicadorExigibilidadeISS]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Codigo], [DESCRICAO] FROM [IndicadorExigibilidadeISS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) ORDER BY [Codigo]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Codigo], [DESCRICAO] FROM [IndicadorExigibilidadeISS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Lojas]
 @QuantidadeLojasLicenca int = NULL,
 @Multilojas bit = NULL,
-@CodigoOperador int = NULL
+@CodigoOperador int = NULL,
+@Filtro varchar(255) = ''
 AS
 SELECT L.[Código Loja], L.[NOME LOJA] AS [Nome Loja], L.[Cidade], L.[Estado], L.[DDD], L.[Telefone]
 FROM [Lojas] L
-WHERE (@Multilojas = 1 AND (SELECT COUNT(*) FROM [Lojas] A WHERE A.[Código Loja] < L.[Código Loja]) < @QuantidadeLojasLicenca)
-OR (ISNULL(@Multilojas, 0) = 0 AND L.[Código Loja] IN (SELECT F.[Loja] FROM [Funcionários] F WHERE F.[Código Funcionário] = @CodigoOperador))
+WHERE ((@Multilojas = 1 AND (SELECT COUNT(*) FROM [Lojas] A WHERE A.[Código Loja] < L.[Código Loja]) < @QuantidadeLojasLicenca)
+   OR (ISNULL(@Multilojas, 0) = 0 AND L.[Código Loja] IN (SELECT F.[Loja] FROM [Funcionários] F WHERE F.[Código Funcionário] = @CodigoOperador)))
+AND (ISNULL(@Filtro, '') = '' OR L.[NOME LOJA] LIKE '%' + @Filtro + '%')
 ORDER BY L.[Código Loja]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NaturezaOperacaoISSQN]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [Codigo], [DESCRICAO] FROM [NaturezaOperacaoISSQN] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) ORDER BY [Codigo]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Codigo], [DESCRICAO] FROM [NaturezaOperacaoISSQN] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NaturezaReceita]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [CodigoNatureza], [DESCRICAO], [CstPisCofins], [TabelaSpedContribuicoes] FROM [NaturezaReceita] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [CodigoNatureza] = @Codigo) ORDER BY [CodigoNatureza]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [CodigoNatureza], [DESCRICAO], [CstPisCofins], [TabelaSpedContribuicoes] FROM [NaturezaReceita] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [CodigoNatureza] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [CodigoNatureza]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NCM]
-@Codigo varchar(20) = '0'
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: the whole list
-SELECT [NCM], [DESCRICAO] FROM [NCM] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [NCM] = @Codigo) ORDER BY [NCM]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [NCM], [DESCRICAO] FROM [NCM] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [NCM] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [NCM]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Subgrupos]
 @Loja int = NULL,
-@Grupo varchar(100) = ''
+@Filtro varchar(255) = ''
 AS
--- @Grupo '': the subgroups of every group
-SELECT [Descrição] AS [Subgrupo], [Grupo], [Código] FROM [Grupo Subgrupo]
-WHERE [Loja] = @Loja AND (ISNULL(@Grupo, '') = '' OR [Grupo] = @Grupo)
+-- @Filtro: text the subgroup's name contains ('' every subgroup of the store)
+SELECT [Descrição] AS [Subgrupo], [Código] FROM [Grupo Subgrupo]
+WHERE [Loja] = @Loja AND [Grupo] = 'SUBGRUPO' AND (ISNULL(@Filtro, '') = '' OR [Descrição] LIKE '%' + @Filtro + '%')
 ORDER BY [Descrição]
 GO
 CREATE PROCEDURE [Produtos_Delete_Registro]
@@ -12796,27 +12929,29 @@ AS
 DELETE FROM [Produto] WHERE [Código Produto] = @Código_Produto
 GO
 CREATE PROCEDURE [Produtos_Desconto_Carrega_Grade]
-@Código_Desconto decimal(18,4) = NULL
+@CodigoDesconto decimal(18,4) = NULL
 AS
-SELECT * FROM [Produto]
+SELECT [Código Produto], [Nome Produto] FROM [Produtos Desconto] WHERE [Código Desconto] = @CodigoDesconto ORDER BY [Nome Produto]
 GO
 CREATE PROCEDURE [Produtos_Desconto_Deleta_Registro]
-@Código int = NULL,
-@p2 decimal(18,4) = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@CodigoProduto varchar(20) = ''
 AS
-DELETE FROM [Produto] WHERE [Código] = @Código
+-- @CodigoProduto '' or 0: every product of the discount
+DELETE FROM [Produtos Desconto] WHERE [Código Desconto] = @CodigoDesconto AND (ISNULL(@CodigoProduto, '') IN ('', '0') OR [Código Produto] = @CodigoProduto)
 GO
 CREATE PROCEDURE [Produtos_Desconto_Inserir]
-@Código_Desconto decimal(18,4) = NULL,
-@Código_Produto float = NULL,
-@Nome_Produto varchar(255) = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@CodigoProduto float = NULL,
+@NomeProduto varchar(100) = NULL
 AS
-INSERT INTO [Produto] ([Código Desconto], [Código Produto], [Nome Produto]) VALUES (@Código_Desconto, @Código_Produto, @Nome_Produto)
+INSERT INTO [Produtos Desconto] ([Código Desconto], [Código Produto], [Nome Produto]) VALUES (@CodigoDesconto, @CodigoProduto, @NomeProduto)
 GO
 CREATE PROCEDURE [Produtos_Desconto_Verifica_Cadastrado]
-@Código int = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@CodigoProduto float = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
+SELECT [Código Produto] FROM [Produtos Desconto] WHERE [Código Desconto] = @CodigoDesconto AND [Código Produto] = @CodigoProduto
 GO
 CREATE PROCEDURE [Produtos_Inserir_Cancelamento]
 @Mesa decimal(18,4) = NULL,
@@ -12894,8 +13029,9 @@ AS
 SELECT * FROM [Recebimentos]
 GO
 CREATE PROCEDURE [Recebimento_Deleta_Cartao_Gerado]
+@Cartao decimal(18,4) = NULL
 AS
-DELETE FROM [Recebimentos]
+DELETE FROM [Cartoes Gerados] WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @DayHour datetime = NULL,
@@ -13383,26 +13519,28 @@ AS
 SELECT * FROM [Status CE]
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Carrega_Grade]
-@DESCONTO decimal(18,4) = NULL
+@CodigoDesconto decimal(18,4) = NULL
 AS
-SELECT * FROM [Subgrupos Desconto]
+SELECT [Subgrupo] FROM [Subgrupos Desconto] WHERE [DESCONTO] = @CodigoDesconto ORDER BY [Subgrupo]
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Deleta_Registro]
-@Codigo float = NULL,
-@p2 varchar(255) = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@Subgrupo varchar(100) = ''
 AS
-DELETE FROM [Subgrupos Desconto] WHERE [Codigo] = @Codigo
+-- @Subgrupo '': every subgroup of the discount
+DELETE FROM [Subgrupos Desconto] WHERE [DESCONTO] = @CodigoDesconto AND (ISNULL(@Subgrupo, '') = '' OR [Subgrupo] = @Subgrupo)
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Inserir]
-@DESCONTO decimal(18,4) = NULL,
-@Subgrupo varchar(255) = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-INSERT INTO [Subgrupos Desconto] ([DESCONTO], [Subgrupo]) VALUES (@DESCONTO, @Subgrupo)
+INSERT INTO [Subgrupos Desconto] ([DESCONTO], [Subgrupo]) VALUES (@CodigoDesconto, @Subgrupo)
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Verifica_Cadastrado]
-@Codigo float = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-SELECT * FROM [Subgrupos Desconto] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT [Subgrupo] FROM [Subgrupos Desconto] WHERE [DESCONTO] = @CodigoDesconto AND [Subgrupo] = @Subgrupo
 GO
 CREATE PROCEDURE [Table_Live_Delete]
 @Numero_Cupom int = NULL,
@@ -13574,10 +13712,10 @@ UPDATE [Tickets] SET [Nome Ticket] = @NomeTicket, [Data Atualização] = @DataAt
 WHERE [Código Ticket] = @CodigoTicket AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [TimesFutebol_CarregaGrade]
-@p1 varchar(255) = NULL,
-@p2 varchar(255) = NULL
+@Loja int = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [TimesFutebol]
+SELECT [NomeTime], [Operador], [DataAtualizacao] FROM [TimesFutebol] WHERE [Código Loja] = @Loja AND (ISNULL(@Filtro, '') = '' OR [NomeTime] LIKE '%' + @Filtro + '%') ORDER BY [NomeTime]
 GO
 CREATE PROCEDURE [TimesFutebol_FiltraGrade]
 @p1 varchar(255) = NULL,
@@ -13730,10 +13868,11 @@ AS
 INSERT INTO [Transferencia Estoques] ([Código Produto], [Quantidade], [Preço], [Valor], [Operador], [Loja], [Código Transferencia], [Código Estoque Origem], [Código Estoque Destino], [Perdas], [Transferência], [Almoxarifado], [Processamento], [Loja Destino], [Transferência Loja], [Almoxarifado Composto], [Parte Composto]) VALUES (@Código_Produto, @Quantidade, @Preço, @Valor, @Operador, @Loja, @Código_Transferencia, @Código_Estoque_Origem, @Código_Estoque_Destino, @Perdas, @Transferência, @Almoxarifado, @Processamento, @Loja_Destino, @Transferência_Loja, @Almoxarifado_Composto, @Parte_Composto)
 GO
 CREATE PROCEDURE [Unidades_Carrega]
-@Codigo int = 0
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
--- @Codigo 0: every unit
-SELECT [id], [unidade], [descricao] FROM [Unidades] WHERE ISNULL(@Codigo, 0) = 0 OR [id] = @Codigo ORDER BY [unidade]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [id], [unidade], [descricao] FROM [Unidades] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [id] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [unidade] LIKE '%' + @Filtro + '%') ORDER BY [id]
 GO
 CREATE PROCEDURE [Unidades_Delete]
 @Codigo int = NULL
@@ -14095,11 +14234,11 @@ UPDATE [Controle Acesso] SET [Código Funcionário] = @Operador, [Data/Hora] = g
 GO
 INSERT INTO [Lojas] ([Código Loja], [NOME LOJA], [Razão Social], [Estado], [Cidade]) VALUES (1, 'LOJA 1', 'LOJA 1', 'SP', 'SAO PAULO')
 GO
-INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Senha], [Membro de Perfil], [Loja]) VALUES (1, 'ADMINISTRADOR', '', 0, 1)
+INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Senha], [Membro de Perfil], [Loja], [Habilitado], [Estado], [Cidade]) VALUES (1, 'ADMINISTRADOR', '', 0, 1, 1, 'SP', 'SAO PAULO')
 GO
 INSERT INTO [Configurações Balcao] ([Digitacao por Codigo no Touch]) VALUES (0)
 GO
-INSERT INTO [NFe] ([ValidarNCM_NFCe], [Homologacao_NFCe], [AssinarXML_NFCe], [ProcessamentoSincrono_NFCe], [Loja]) VALUES ('False', 'True', 'False', 'False', 1)
+INSERT INTO [NFe] ([ValidarNCM_NFCe], [Homologacao_NFCe], [AssinarXML_NFCe], [ProcessamentoSincrono_NFCe], [Loja]) VALUES (0, 1, 0, 0, 1)
 GO
 INSERT INTO [ImpressorasCodigos] ([Código Impressora], [Modelo Impressora], [Expandido], [Normal], [Corte Total], [Corte Parcial], [Centralizado], [CentralizadoFim], [Negrito], [NegritoFim], [ExpandidoFim]) VALUES (1, 'MECAF 402', '', '', 0, '', '', '', '', '', '')
 GO
