@@ -13,7 +13,7 @@ Module FuncoesGenericas
         Dim vIE As SHDocVw.InternetExplorer
         Try
             Dim clsid As New Guid("0002DF01-0000-0000-C000-000000000046")
-            vIE = Activator.CreateInstance(Type.GetTypeFromCLSID(clsid))
+            vIE = CreateObject("InternetExplorer.Application")
 
             vIE.Top = 0
             vIE.Left = 0

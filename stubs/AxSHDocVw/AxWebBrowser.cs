@@ -7,7 +7,7 @@ namespace AxSHDocVw
 {
     public class AxWebBrowser : Control, System.ComponentModel.ISupportInitialize
     {
-        private readonly Label endereco = new Label { Dock = DockStyle.Fill };
+        private readonly Label endereco = new Label { Dock = DockStyle.Fill, UseMnemonic = false };
 
         public AxWebBrowser() { Controls.Add(endereco); }
 
