@@ -251,7 +251,8 @@ CREATE TABLE [Bairros] (
 [Código Loja] int NULL,
 [Código Bairro] int NULL,
 [Data Atualização] datetime NULL,
-[Operador] varchar(100) NULL
+[Operador] varchar(100) NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Balcao Pendente] (
@@ -513,7 +514,8 @@ CREATE TABLE [Caixas em Uso] (
 [TICKET] bit NULL DEFAULT 0,
 [Total] decimal(18,4) NULL,
 [DataProblema] datetime NULL,
-[QuantidadePendente] decimal(18,4) NULL
+[QuantidadePendente] decimal(18,4) NULL,
+[Loja] int NULL
 )
 GO
 CREATE TABLE [Cartões Bloqueados] (
@@ -556,10 +558,11 @@ CREATE TABLE [Cartões Crédito] (
 [Tipo Pagamento] bit NULL DEFAULT 0,
 [Data Atualização] datetime NULL,
 [Desconto] decimal(18,4) NULL,
-[Fechar Data Caixa] datetime NULL,
+[Fechar Data Caixa] bit NULL DEFAULT 0,
 [No Dias] int NULL,
 [Operador] varchar(100) NULL,
-[Operadora] varchar(100) NULL
+[Operadora] varchar(100) NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Cartoes Gerados] (
@@ -573,7 +576,9 @@ CREATE TABLE [Cartoes Gerados] (
 [Mesa] int NULL,
 [Pre Pago] decimal(18,4) NULL,
 [Código Cliente] int NULL,
-[Loja Cliente] decimal(18,4) NULL
+[Loja Cliente] decimal(18,4) NULL,
+[Limite] decimal(18,4) NULL,
+[Passou Portaria] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Cartões Ocorrencias] (
@@ -593,12 +598,17 @@ CREATE TABLE [Cartões Pagos] (
 [Data Caixa] datetime NULL,
 [Loja] int NULL,
 [Periodo] varchar(100) NULL,
-[Período] varchar(100) NULL
+[Período] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Nº Caixa] int NULL
 )
 GO
 CREATE TABLE [Cartões Pagos Local] (
 [Nº Caixa] int NULL,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Cartão] decimal(18,4) NULL,
+[Nº Cupom] int NULL,
+[Loja] int NULL
 )
 GO
 CREATE TABLE [cep] (
@@ -892,7 +902,9 @@ CREATE TABLE [Comissões Local] (
 [Entrega_Programada] bit NULL DEFAULT 0,
 [Código Vendedor] int NULL,
 [Nº Cupom] int NULL,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Nº Caixa] int NULL,
+[Loja] int NULL
 )
 GO
 CREATE TABLE [Composições] (
@@ -1882,8 +1894,8 @@ GO
 CREATE TABLE [Conta Corrente Assinada] (
 [Data Operação] datetime NULL,
 [Data Caixa] datetime NULL,
-[Entrada] bit NULL DEFAULT 0,
-[Saida] bit NULL DEFAULT 0,
+[Entrada] decimal(18,4) NULL DEFAULT 0,
+[Saida] decimal(18,4) NULL DEFAULT 0,
 [Saldo] decimal(18,4) NULL,
 [Nº Cupom] int NULL,
 [Nº Caixa] int NULL,
@@ -2013,7 +2025,10 @@ CREATE TABLE [Contadores] (
 [Fax] varchar(20) NULL,
 [Numero] int NULL,
 [Operador] varchar(100) NULL,
-[Telefone] varchar(20) NULL
+[Telefone] varchar(20) NULL,
+[GUID] varchar(50) NULL,
+[IBGE Cidade] varchar(100) NULL,
+[IBGE Estado] int NULL
 )
 GO
 CREATE TABLE [Contas a Pagar] (
@@ -2242,19 +2257,27 @@ CREATE TABLE [CST] (
 )
 GO
 CREATE TABLE [CST COFINS] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código CST] varchar(10) NULL,
+[Nome CST] varchar(255) NULL
 )
 GO
 CREATE TABLE [CST COFINS ENTRADA] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código CST] varchar(10) NULL,
+[Nome CST] varchar(255) NULL
 )
 GO
 CREATE TABLE [CST PIS] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código CST] varchar(10) NULL,
+[Nome CST] varchar(255) NULL
 )
 GO
 CREATE TABLE [CST PIS ENTRADA] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código CST] varchar(10) NULL,
+[Nome CST] varchar(255) NULL
 )
 GO
 CREATE TABLE [DAV_EMITIDOS] (
@@ -2289,7 +2312,12 @@ CREATE TABLE [Descontos] (
 )
 GO
 CREATE TABLE [Descontos Local] (
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Nº Cupom] int NULL,
+[Nº Caixa] int NULL,
+[Loja] int NULL,
+[Valor Desconto] decimal(18,4) NULL,
+[Código Validador] int NULL
 )
 GO
 CREATE TABLE [Descontos Subgrupos] (
@@ -2530,7 +2558,11 @@ CREATE TABLE [ECF Log] (
 [CreditoICMS] decimal(18,4) NULL,
 [BaseCalcCOFINS] decimal(18,4) NULL,
 [MovimentaEstoque] decimal(18,4) NULL,
-[GuidVenda] varchar(50) NULL
+[GuidVenda] varchar(50) NULL,
+[Nº Cupom] int NULL,
+[Data Caixa] datetime NULL,
+[Loja] int NULL,
+[Protocolo_NFe] varchar(100) NULL
 )
 GO
 CREATE TABLE [ECF Log Local] (
@@ -2618,7 +2650,10 @@ CREATE TABLE [ECF Log Local] (
 [Ticket] decimal(18,4) NULL,
 [ContraVale] varchar(100) NULL,
 [Assinada] varchar(100) NULL,
-[Cortesia] varchar(100) NULL
+[Cortesia] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Data Caixa] datetime NULL,
+[Loja] int NULL
 )
 GO
 CREATE TABLE [ECFs] (
@@ -3150,7 +3185,9 @@ CREATE TABLE [Formas de Pagamento] (
 [Plano de Contas 2] varchar(100) NULL,
 [Loja] int NULL,
 [Código Forma Pagamento] int NULL,
-[Operador] varchar(100) NULL
+[Operador] varchar(100) NULL,
+[Conta p/ Depósito] int NULL,
+[Data Atualização] datetime NULL
 )
 GO
 CREATE TABLE [FormasDePagamentoECF] (
@@ -3187,7 +3224,8 @@ CREATE TABLE [Fornecedores] (
 [Data Atualização] datetime NULL,
 [Endereço] varchar(255) NULL,
 [Observação] varchar(255) NULL,
-[País] varchar(100) NULL
+[País] varchar(100) NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [FTP] (
@@ -3196,7 +3234,9 @@ CREATE TABLE [FTP] (
 [Data Inicio] datetime NULL,
 [Data Termino] datetime NULL,
 [Erro Ftp] varchar(255) NULL,
-[Porta] int NULL
+[Porta] int NULL,
+[Arquivo] varchar(255) NULL,
+[Status] int NULL
 )
 GO
 CREATE TABLE [Funcionários] (
@@ -3375,7 +3415,7 @@ GO
 CREATE TABLE [IBGE UF] (
 [Codigo IBGE] int NULL,
 [Sigla UF] varchar(2) NULL,
-[NOME UF] varchar(2) NULL
+[NOME UF] varchar(50) NULL
 )
 GO
 CREATE TABLE [HistoricoMovimentacaoEstoque] (
@@ -3639,7 +3679,7 @@ CREATE TABLE [Lojas] (
 [propria] bit NULL DEFAULT 0,
 [IBGE Estado] decimal(18,4) NULL,
 [usa_fli] bit NULL DEFAULT 0,
-[CRC_Contador] int NULL,
+[CRC_Contador] varchar(100) NULL,
 [ID_MODELOLOJA] varchar(50) NULL,
 [Central] bit NULL DEFAULT 0,
 [Ultimo Envio] datetime NULL,
@@ -3998,7 +4038,8 @@ CREATE TABLE [Motivos Cancelamento] (
 [Reserva] varchar(100) NULL,
 [Situação] varchar(100) NULL,
 [Código Cancelamento] int NULL,
-[Data Atualização] datetime NULL
+[Data Atualização] datetime NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Motivos Pontos Franquia] (
@@ -4010,7 +4051,8 @@ CREATE TABLE [Motivos Pontos Franquia] (
 [Codigo] float NULL,
 [Maximo] bit NULL DEFAULT 0,
 [Pesquisa] varchar(100) NULL,
-[Busca Rapida] decimal(18,4) NULL
+[Busca Rapida] decimal(18,4) NULL,
+[Data Atualização] datetime NULL
 )
 GO
 CREATE TABLE [Movimentação] (
@@ -4467,7 +4509,8 @@ CREATE TABLE [Operacao Central de Entrega] (
 )
 GO
 CREATE TABLE [Operadoras] (
-[ID_OPERADORA] int NULL
+[ID_OPERADORA] int NULL,
+[NOME_OPERADORA] varchar(100) NULL
 )
 GO
 CREATE TABLE [ORCAMENTO] (
@@ -4980,7 +5023,8 @@ CREATE TABLE [Plano de Contas] (
 [Percentual Esperado] decimal(18,4) NULL,
 [Operador] varchar(100) NULL,
 [Tp] varchar(100) NULL,
-[Data Atualização] datetime NULL
+[Data Atualização] datetime NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Poduto Marketing] (
@@ -5614,11 +5658,14 @@ CREATE TABLE [Status Impressão] (
 )
 GO
 CREATE TABLE [StatusEntrega] (
-[Cliente] varchar(100) NULL
+[Cliente] varchar(100) NULL,
+[Pedido] int NULL,
+[Terminal] int NULL
 )
 GO
 CREATE TABLE [StatusMesa] (
-[Terminal] int NULL
+[Terminal] int NULL,
+[Mesa] int NULL
 )
 GO
 CREATE TABLE [Subgrupos Desconto] (
@@ -5739,10 +5786,12 @@ CREATE TABLE [Tickets] (
 [Tipo Pagamento] bit NULL DEFAULT 0,
 [Data Atualização] datetime NULL,
 [Desconto] decimal(18,4) NULL,
-[Dia da Semana] int NULL,
+[Dia da Semana] varchar(20) NULL,
 [No Dias] int NULL,
 [Operador] varchar(100) NULL,
-[Taxa Bancária] decimal(18,4) NULL
+[Taxa Bancária] decimal(18,4) NULL,
+[Loja] int NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [TimesFutebol] (
@@ -6250,57 +6299,73 @@ AS
 UPDATE [Area_Loja] SET [NOME_AREA] = @NOME_AREA, [Operador] = @Operador WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Bairros_Carrega_Grade]
-@p1 decimal(18,4) = NULL
+@Loja int = 0
 AS
-SELECT * FROM [Bairros]
+-- @Loja 0: the neighbourhoods of every store
+SELECT B.[Código Bairro], B.[Bairro], L.[NOME LOJA] AS [Loja Atendente], B.[Código Loja], B.[Operador], B.[Data Atualização]
+FROM [Bairros] B LEFT JOIN [Lojas] L ON L.[Código Loja] = B.[Código Loja]
+WHERE ISNULL(@Loja, 0) = 0 OR B.[Código Loja] = @Loja
+ORDER BY B.[Bairro]
 GO
 CREATE PROCEDURE [Bairros_Delete_Registro]
-@Código_Bairro int = NULL
+@CodigoBairro int = NULL
 AS
-DELETE FROM [Bairros] WHERE [Código Bairro] = @Código_Bairro
+DELETE FROM [Bairros] WHERE [Código Bairro] = @CodigoBairro
 GO
 CREATE PROCEDURE [Bairros_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Bairros]
+SELECT B.[Código Bairro], B.[Bairro], L.[NOME LOJA] AS [Loja Atendente], B.[Código Loja], B.[Operador], B.[Data Atualização]
+FROM [Bairros] B LEFT JOIN [Lojas] L ON L.[Código Loja] = B.[Código Loja]
+WHERE (@Pesquisa = 'Código Bairro' AND B.[Código Bairro] = @BuscaRapida)
+   OR (@Pesquisa = 'Loja Atendente' AND B.[Código Loja] = @BuscaRapida)
+ORDER BY B.[Bairro]
 GO
 CREATE PROCEDURE [Bairros_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
-@Codigo varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Bairros]
+SELECT B.[Código Bairro], B.[Bairro], L.[NOME LOJA] AS [Loja Atendente], B.[Código Loja], B.[Operador], B.[Data Atualização]
+FROM [Bairros] B LEFT JOIN [Lojas] L ON L.[Código Loja] = B.[Código Loja]
+WHERE (@Pesquisa = 'Bairro' AND B.[Bairro] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Operador' AND B.[Operador] LIKE @BuscaRapida)
+ORDER BY B.[Bairro]
 GO
 CREATE PROCEDURE [Bairros_Inserir_Registro]
-@Bairro varchar(255) = NULL,
-@NomeLojaAtendente decimal(18,4) = NULL,
-@Operador varchar(255) = NULL,
-@GUID varchar(255) = NULL
+@Bairro varchar(100) = NULL,
+@CodigoLojaAtendente int = NULL,
+@Operador varchar(100) = NULL,
+@GUID varchar(50) = NULL
 AS
-INSERT INTO [Bairros] ([Bairro], [Operador]) VALUES (@Bairro, @Operador)
+DECLARE @CodigoBairro int
+SELECT @CodigoBairro = ISNULL(MAX([Código Bairro]), 0) + 1 FROM [Bairros]
+INSERT INTO [Bairros] ([Código Bairro], [Bairro], [Código Loja], [Operador], [Data Atualização], [GUID])
+VALUES (@CodigoBairro, @Bairro, @CodigoLojaAtendente, @Operador, GETDATE(), @GUID)
 GO
 CREATE PROCEDURE [Bairros_Seleciona_Lojas]
 AS
-SELECT * FROM [Bairros]
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja] FROM [Lojas] ORDER BY [NOME LOJA]
 GO
 CREATE PROCEDURE [Bairros_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL
+@CodigoBairro int = NULL
 AS
-SELECT * FROM [Bairros]
+SELECT * FROM [Bairros] WHERE [Código Bairro] = @CodigoBairro
 GO
 CREATE PROCEDURE [Bairros_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Bairros]
+SELECT * FROM [Bairros] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Bairros_Update_Registro]
-@Bairro varchar(255) = NULL,
-@NomeLojaAtendente decimal(18,4) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Código_Bairro int = NULL
+@Bairro varchar(100) = NULL,
+@CodigoLojaAtendente int = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@CodigoBairro int = NULL
 AS
-UPDATE [Bairros] SET [Bairro] = @Bairro, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Código Bairro] = @Código_Bairro
+UPDATE [Bairros] SET [Bairro] = @Bairro, [Código Loja] = @CodigoLojaAtendente, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador
+WHERE [Código Bairro] = @CodigoBairro
 GO
 CREATE PROCEDURE [BAIXA_ESTOQUE_COMODATO]
 @CodigoPedido varchar(255) = NULL,
@@ -6394,8 +6459,10 @@ AS
 SELECT * FROM [Cadastro Portaria] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Infos_Cartao]
+@Cartao decimal(18,4) = NULL
 AS
-SELECT * FROM [Cadastro Portaria]
+SELECT [Cartão], [Nome Cliente], [Homem], [consumação] AS [Consumação], [Valor Consumação], [Valor Consumação Homem], [Valor Consumação Mulher], [Limite], [Passou Portaria], [Código Cliente], [Loja Cliente], [Mesa], [Pre Pago]
+FROM [Cartoes Gerados] WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Update_Cartao_Gerado]
 @Cartao decimal(18,4) = NULL,
@@ -6493,9 +6560,8 @@ AS
 INSERT INTO [Caixa XML Enviado] ([Weekly], [Loja]) VALUES (@Weekly, @Loja)
 GO
 CREATE PROCEDURE [CaixasemUso_Select]
-@p1 varchar(255) = NULL
 AS
-SELECT * FROM [Caixas em Uso]
+SELECT [Nome Caixa], [Numero Caixa], [Data Caixa], [Em Processo], [Loja] FROM [Caixas em Uso] ORDER BY [Numero Caixa]
 GO
 CREATE PROCEDURE [Carrega_CFOP]
 @p1 decimal(18,4) = NULL
@@ -6503,53 +6569,69 @@ AS
 SELECT * FROM [CFOP]
 GO
 CREATE PROCEDURE [Cartoes_Credito_Carrega_Grade]
-AS
-SELECT * FROM [Cartões Crédito]
-GO
-CREATE PROCEDURE [Cartoes_Credito_Delete_Registro]
-@Código_Cartão decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Cartões Crédito] WHERE [Código Cartão] = @Código_Cartão AND [Loja] = @Loja
+SELECT [Código Cartão], [Nome Cartão], [No Dias], [Desconto], [Fechar Data Caixa], [Tipo Cartão], [Operador], [Data Atualização], [Operadora], [OperadoraCartao], [Loja]
+FROM [Cartões Crédito] WHERE [Loja] = @Loja ORDER BY [Nome Cartão]
+GO
+CREATE PROCEDURE [Cartoes_Credito_Delete_Registro]
+@CodigoCartao decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+DELETE FROM [Cartões Crédito] WHERE [Código Cartão] = @CodigoCartao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Credito_Filtra_Grade_Numerico]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cartões Crédito] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Cartão], [Nome Cartão], [No Dias], [Desconto], [Fechar Data Caixa], [Tipo Cartão], [Operador], [Data Atualização], [Operadora], [OperadoraCartao], [Loja]
+FROM [Cartões Crédito]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Código Cartão' AND [Código Cartão] = @BuscaRapida)
+  OR (@Pesquisa = 'No de Dias' AND [No Dias] = @BuscaRapida)
+  OR (@Pesquisa = 'Desconto' AND [Desconto] = @BuscaRapida))
+ORDER BY [Nome Cartão]
 GO
 CREATE PROCEDURE [Cartoes_Credito_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cartões Crédito] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Cartão], [Nome Cartão], [No Dias], [Desconto], [Fechar Data Caixa], [Tipo Cartão], [Operador], [Data Atualização], [Operadora], [OperadoraCartao], [Loja]
+FROM [Cartões Crédito]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Nome Cartão' AND [Nome Cartão] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida))
+ORDER BY [Nome Cartão]
 GO
 CREATE PROCEDURE [Cartoes_Credito_Seleciona_Registro]
-@Codigo float = NULL,
+@CodigoCartao decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cartões Crédito] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Cartões Crédito] WHERE [Código Cartão] = @CodigoCartao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Credito_Seleciona_Registro_GUID]
-@Codigo float = NULL,
+@GUID varchar(50) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cartões Crédito] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Cartões Crédito] WHERE [GUID] = @GUID AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Credito_Update_Registro]
-@nome_cartão varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@NDias decimal(18,4) = NULL,
-@DescontoOperadora decimal(18,4) = NULL,
-@DataBaseada bit = NULL,
-@Código_Cartão decimal(18,4) = NULL,
+@NomeCartao varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NumeroDias int = NULL,
+@Desconto decimal(18,4) = NULL,
+@FecharDataCaixa bit = NULL,
+@CodigoCartao decimal(18,4) = NULL,
 @Loja int = NULL,
-@tipo_cartão varchar(255) = NULL
+@TipoCartao varchar(100) = NULL,
+@Operadora varchar(100) = NULL,
+@OperadoraCartao decimal(18,4) = NULL
 AS
-UPDATE [Cartões Crédito] SET [nome cartão] = @nome_cartão, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [tipo cartão] = @tipo_cartão WHERE [Código Cartão] = @Código_Cartão AND [Loja] = @Loja
+UPDATE [Cartões Crédito] SET [Nome Cartão] = @NomeCartao, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [No Dias] = @NumeroDias, [Desconto] = @Desconto, [Fechar Data Caixa] = @FecharDataCaixa, [Tipo Cartão] = @TipoCartao, [Operadora] = @Operadora, [OperadoraCartao] = @OperadoraCartao
+WHERE [Código Cartão] = @CodigoCartao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Gerados_Seleciona]
 AS
@@ -6651,11 +6733,16 @@ AS
 SELECT * FROM [Clientes]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Grade]
-@LojaPesquisa decimal(18,4) = NULL,
-@Operador varchar(255) = NULL,
-@x01ListaLojas varchar(255) = NULL
+@LojaPesquisa int = 0,
+@CodigoOperador int = NULL,
+@ListaLojas varchar(255) = NULL
 AS
-SELECT * FROM [Clientes]
+-- @LojaPesquisa 0: the clients of the stores listed in @ListaLojas (the operator's stores; '' every store)
+-- unused: @CodigoOperador (the operator's stores come in @ListaLojas)
+SELECT [Código Cliente], [Nome Cliente], [DDD], [Telefone], [Estado], [Cidade], [Loja], [Endereço], [Bairro], [CPF], [CNPJ] FROM [Clientes]
+WHERE (( ISNULL(@LojaPesquisa, 0) = 0 AND (ISNULL(@ListaLojas, '') = '' OR CHARINDEX(',' + CAST([Loja] AS varchar(20)) + ',', ',' + @ListaLojas + ',') > 0))
+  OR [Loja] = @LojaPesquisa)
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Tipo]
 @Loja int = NULL
@@ -6690,28 +6777,64 @@ AS
 SELECT * FROM [Clientes] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente)
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Codigo]
-@Código_Cliente int = NULL,
-@Cliente varchar(255) = NULL,
-@Loja int = NULL,
-@ConfigLoja decimal(18,4) = NULL,
-@Operador varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@CodigoCliente int = NULL,
+@LojaPesquisa int = 0,
+@CodigoOperador int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @LojaPesquisa 0: every store
+-- unused: @Pesquisa (the only numeric criterion is Código Cliente), @CodigoOperador (the store is chosen in @LojaPesquisa)
+SELECT [Código Cliente], [Nome Cliente], [DDD], [Telefone], [Estado], [Cidade], [Loja], [Endereço], [Bairro], [CPF], [CNPJ] FROM [Clientes]
+WHERE [Código Cliente] = @CodigoCliente AND (ISNULL(@LojaPesquisa, 0) = 0 OR [Loja] = @LojaPesquisa)
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Data]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL,
-@LojaPesquisa decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@Data datetime = NULL,
+@LojaPesquisa int = 0,
+@CodigoOperador int = NULL
 AS
-SELECT * FROM [Clientes]
+-- @LojaPesquisa 0: every store
+-- unused: @CodigoOperador (the store is chosen in @LojaPesquisa)
+SELECT [Código Cliente], [Nome Cliente], [DDD], [Telefone], [Estado], [Cidade], [Loja], [Endereço], [Bairro], [CPF], [CNPJ] FROM [Clientes]
+WHERE (ISNULL(@LojaPesquisa, 0) = 0 OR [Loja] = @LojaPesquisa)
+AND ((@Pesquisa = 'Data Atualização' AND [Data Atualização] >= @Data AND [Data Atualização] < DATEADD(day, 1, @Data))
+  OR (@Pesquisa = 'Data Nascimento' AND MONTH([Data Nascimento]) = MONTH(@Data) AND DAY([Data Nascimento]) = DAY(@Data)))
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
-@LojaPesquisa decimal(18,4) = NULL,
-@Operador varchar(255) = NULL
+@LojaPesquisa int = 0,
+@CodigoOperador int = NULL
 AS
-SELECT * FROM [Clientes]
+-- @LojaPesquisa 0: every store
+-- unused: @CodigoOperador (the store is chosen in @LojaPesquisa)
+SELECT [Código Cliente], [Nome Cliente], [DDD], [Telefone], [Estado], [Cidade], [Loja], [Endereço], [Bairro], [CPF], [CNPJ] FROM [Clientes]
+WHERE (ISNULL(@LojaPesquisa, 0) = 0 OR [Loja] = @LojaPesquisa)
+AND CASE @Pesquisa
+  WHEN 'Bairro' THEN [Bairro]
+  WHEN 'Cartão de Crédito' THEN [Cartão de Crédito]
+  WHEN 'CEP' THEN [CEP]
+  WHEN 'Cidade' THEN [Cidade]
+  WHEN 'CPF' THEN [CPF]
+  WHEN 'CNPJ' THEN [CNPJ]
+  WHEN 'DDD' THEN [DDD]
+  WHEN 'E-mail' THEN [e-mail]
+  WHEN 'Endereço' THEN [Endereço]
+  WHEN 'Estado' THEN [Estado]
+  WHEN 'Fax' THEN [Fax]
+  WHEN 'Inscrição Estadual' THEN [Inscrição Estadual]
+  WHEN 'Nº Cartão' THEN [Nº Cartão]
+  WHEN 'Nome Cliente' THEN [Nome Cliente]
+  WHEN 'Observação' THEN [Observação]
+  WHEN 'Operador' THEN [Operador]
+  WHEN 'RG' THEN [RG]
+  WHEN 'Telefone' THEN [Telefone]
+  WHEN 'Tipo' THEN CAST([Tipo] AS varchar(20))
+  WHEN 'Código Externo' THEN CAST([Código Externo] AS varchar(20))
+END LIKE @BuscaRapida
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Inserir_Registro]
 @Nome_Cliente_1 varchar(255) = NULL,
@@ -6867,10 +6990,10 @@ AS
 SELECT * FROM [Clientes] WHERE (@CodigoLoja IS NULL OR [Código Loja] = @CodigoLoja)
 GO
 CREATE PROCEDURE [Clientes_Seleciona_Registro]
-@Codigo int = NULL,
+@CodigoCliente int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Clientes] WHERE [Código Cliente] = @CodigoCliente AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Clientes_Seleciona_Registro_GUID]
 @Gid varchar(255) = NULL,
@@ -7067,8 +7190,9 @@ AS
 SELECT * FROM [Coletores]
 GO
 CREATE PROCEDURE [ComboProduto_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+SELECT [codigo] AS [Codigo], [Descricao], [ValorDesconto] FROM [Combo] WHERE [Código Loja] = @Loja ORDER BY [codigo]
 GO
 CREATE PROCEDURE [ComboProduto_Carrega_Grade_ProdutosSubGrupo]
 @CodigoComboEdicao decimal(18,4) = NULL,
@@ -7251,8 +7375,10 @@ AS
 INSERT INTO [Conciliação de Caixa] ([Loja], [Nº Caixa], [Nº Fechamento], [Tipo Pagamento], [Período]) VALUES (@Loja, @Nº_Caixa, @Nº_Fechamento, @Tipo_Pagamento, @Período)
 GO
 CREATE PROCEDURE [Conciliacao_Pendentes_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Conciliação de Caixa]
+SELECT DISTINCT [Data/Hora Abertura], [Nº Fechamento], [Nº Caixa], [Loja]
+FROM [Conciliação de Caixa] WHERE [Loja] = @Loja AND ISNULL([Conciliado], 0) = 0 ORDER BY [Data/Hora Abertura]
 GO
 CREATE PROCEDURE [Conciliacao_Seleciona_Data_Vcto]
 @Tipo_Pagamento varchar(255) = NULL,
@@ -8132,81 +8258,92 @@ SELECT * FROM [Conta Corrente Assinada] WHERE (@Código_Cliente IS NULL OR [Cód
 GO
 CREATE PROCEDURE [Contadores_Carrega_Grade]
 AS
-SELECT * FROM [Contadores]
+SELECT [CRC], [NomeContador], [Estado], [DDD], [Telefone], [Cidade] FROM [Contadores] ORDER BY [NomeContador]
 GO
 CREATE PROCEDURE [Contadores_Delete_Registro]
-@CRC varchar(255) = NULL
+@CRC varchar(100) = NULL
 AS
 DELETE FROM [Contadores] WHERE [CRC] = @CRC
 GO
 CREATE PROCEDURE [Contadores_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(20) = NULL
 AS
-SELECT * FROM [Contadores]
+-- unused: @Pesquisa (the only numeric criterion is DDD)
+SELECT [CRC], [NomeContador], [Estado], [DDD], [Telefone], [Cidade] FROM [Contadores] WHERE [DDD] = @BuscaRapida ORDER BY [NomeContador]
 GO
 CREATE PROCEDURE [Contadores_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Contadores]
+SELECT [CRC], [NomeContador], [Estado], [DDD], [Telefone], [Cidade] FROM [Contadores]
+WHERE (@Pesquisa = 'CRC Contador' AND [CRC] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Nome Contador' AND [NomeContador] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'UF' AND [Estado] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Telefone' AND [Telefone] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Cidade' AND [Cidade] LIKE @BuscaRapida)
+ORDER BY [NomeContador]
 GO
 CREATE PROCEDURE [Contadores_Inserir_Registro]
-@GUID varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@CRC varchar(255) = NULL,
-@NomeContador varchar(255) = NULL,
-@CPF varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@CEP varchar(255) = NULL,
+@GUID varchar(50) = NULL,
+@Operador varchar(100) = NULL,
+@CRC varchar(100) = NULL,
+@NomeContador varchar(100) = NULL,
+@CPF varchar(20) = NULL,
+@CNPJ varchar(20) = NULL,
+@CEP varchar(10) = NULL,
 @Endereco varchar(255) = NULL,
-@Numero int = NULL,
+@Numero varchar(20) = NULL,
 @Complemento varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
 @Email varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado varchar(20) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL
 AS
-INSERT INTO [Contadores] ([Operador], [CRC], [NomeContador], [CPF], [CNPJ], [CEP], [Endereco], [Numero], [Complemento], [Bairro], [DDD], [Telefone], [Fax], [Email], [Cidade], [Estado]) VALUES (@Operador, @CRC, @NomeContador, @CPF, @CNPJ, @CEP, @Endereco, @Numero, @Complemento, @Bairro, @DDD, @Telefone, @Fax, @Email, @Cidade, @Estado)
+DECLARE @CodigoContador int
+SELECT @CodigoContador = ISNULL(MAX([COD_CONTADOR]), 0) + 1 FROM [Contadores]
+INSERT INTO [Contadores] ([COD_CONTADOR], [GUID], [Operador], [Data Atualização], [CRC], [NomeContador], [CPF], [CNPJ], [CEP], [Endereco], [Numero], [Complemento], [Bairro], [DDD], [Telefone], [Fax], [Email], [IBGE Cidade], [IBGE Estado], [Cidade], [Estado])
+VALUES (@CodigoContador, @GUID, @Operador, GETDATE(), @CRC, @NomeContador, @CPF, @CNPJ, @CEP, @Endereco, NULLIF(@Numero, ''), @Complemento, @Bairro, @DDD, @Telefone, @Fax, @Email, @IBGECidade, NULLIF(@IBGEEstado, ''), @Cidade, @Estado)
 GO
 CREATE PROCEDURE [Contadores_Seleciona_Registro]
-@Codigo varchar(255) = NULL
+@CRC varchar(100) = NULL
 AS
-SELECT * FROM [Contadores]
+SELECT * FROM [Contadores] WHERE [CRC] = @CRC
 GO
 CREATE PROCEDURE [Contadores_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Contadores]
+SELECT * FROM [Contadores] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Contadores_Update_Registro]
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@CRCOriginal varchar(255) = NULL,
-@CRC varchar(255) = NULL,
-@NomeContador varchar(255) = NULL,
-@CPF varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@CEP varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@CRCOriginal varchar(100) = NULL,
+@CRC varchar(100) = NULL,
+@NomeContador varchar(100) = NULL,
+@CPF varchar(20) = NULL,
+@CNPJ varchar(20) = NULL,
+@CEP varchar(10) = NULL,
 @Endereco varchar(255) = NULL,
-@Numero int = NULL,
+@Numero varchar(20) = NULL,
 @Complemento varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
 @Email varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado varchar(20) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL
 AS
-UPDATE [Contadores] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [CRC] = @CRC, [NomeContador] = @NomeContador, [CPF] = @CPF, [CNPJ] = @CNPJ, [CEP] = @CEP, [Endereco] = @Endereco, [Complemento] = @Complemento, [Bairro] = @Bairro, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [Cidade] = @Cidade, [Estado] = @Estado WHERE [Numero] = @Numero
+UPDATE [Contadores] SET [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [CRC] = @CRC, [NomeContador] = @NomeContador, [CPF] = @CPF, [CNPJ] = @CNPJ, [CEP] = @CEP, [Endereco] = @Endereco, [Numero] = NULLIF(@Numero, ''), [Complemento] = @Complemento, [Bairro] = @Bairro, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [IBGE Cidade] = @IBGECidade, [IBGE Estado] = NULLIF(@IBGEEstado, ''), [Cidade] = @Cidade, [Estado] = @Estado
+WHERE [CRC] = @CRCOriginal
 GO
 CREATE PROCEDURE [Contas_Fechadas_Update]
 @Nº_Cupom int = NULL,
@@ -8235,8 +8372,10 @@ AS
 SELECT * FROM [Contas Financeiras]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Contas Financeiras]
+SELECT [Código Conta], [Nome Conta], [Agencia], [DigitoVerificadorAgencia], [Nome Agencia], [Conta Corrente], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Limite], [Código Conta] AS [IdContaFinanceira]
+FROM [Contas Financeiras] WHERE [Loja] = @Loja ORDER BY [Código Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Delete_Registro]
 @Código_Conta int = NULL,
@@ -8321,8 +8460,10 @@ AS
 SELECT * FROM [Contas a Pagar]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar]
+SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histórico1], [Plano de Contas], [Plano de Contas2], [N Documento], [Data Emissão], [Valor Pagamento], [Data Pagamento]
+FROM [Contas a Pagar] WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_1]
 @TextoNulo varchar(255) = NULL
@@ -8584,42 +8725,44 @@ INSERT INTO [Cotação Lojas] ([Código Cotação]) VALUES (@Código_Cotação)
 GO
 CREATE PROCEDURE [CST_Carrega_Grade]
 AS
-SELECT * FROM [CST]
+SELECT [Código CST], [Nome CST], [CSOSN_Entrada], [Operador], [Data Atualização] FROM [CST] ORDER BY [CSOSN_Entrada], [Código CST]
 GO
 CREATE PROCEDURE [CST_Deleta_Registro]
-@Codigo int = NULL
+@CodigoCST int = NULL
 AS
-DELETE FROM [CST] WHERE [Codigo] = @Codigo
+DELETE FROM [CST] WHERE [Código CST] = @CodigoCST
 GO
 CREATE PROCEDURE [CST_Filtra_Grade]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [CST]
+SELECT [Código CST], [Nome CST], [CSOSN_Entrada], [Operador], [Data Atualização] FROM [CST]
+WHERE (@Pesquisa = 'Código CST' AND [Código CST] = @BuscaRapida) OR (@Pesquisa = 'Nome CST' AND [Nome CST] LIKE @BuscaRapida)
+ORDER BY [CSOSN_Entrada], [Código CST]
 GO
 CREATE PROCEDURE [CST_Inserir_Registro]
-@Codigo int = NULL,
-@Nome_CST varchar(255) = NULL,
-@p3 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@CSOSN bit = NULL
+@CodigoCST int = NULL,
+@NomeCST varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@CSOSN bit = 0
 AS
-INSERT INTO [CST] ([Codigo], [Nome CST], [Operador]) VALUES (@Codigo, @Nome_CST, @Operador)
+INSERT INTO [CST] ([Código CST], [Nome CST], [Data Atualização], [Operador], [CSOSN_Entrada]) VALUES (@CodigoCST, @NomeCST, @DataAtualizacao, @Operador, @CSOSN)
 GO
 CREATE PROCEDURE [CST_Seleciona_Registro]
-@Codigo int = NULL,
-@CSOSN bit = NULL
+@CodigoCST int = NULL,
+@CSOSN bit = 0
 AS
-SELECT * FROM [CST] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [CST] WHERE [Código CST] = @CodigoCST AND ISNULL([CSOSN_Entrada], 0) = @CSOSN
 GO
 CREATE PROCEDURE [CST_Update_Registro]
-@Codigo int = NULL,
-@Nome_CST varchar(255) = NULL,
-@p3 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@CSOSN bit = NULL
+@CodigoCST int = NULL,
+@NomeCST varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@CSOSN bit = 0
 AS
-UPDATE [CST] SET [Nome CST] = @Nome_CST, [Operador] = @Operador WHERE [Codigo] = @Codigo
+UPDATE [CST] SET [Nome CST] = @NomeCST, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador WHERE [Código CST] = @CodigoCST AND ISNULL([CSOSN_Entrada], 0) = @CSOSN
 GO
 CREATE PROCEDURE [Desconto_Atualiza_Infos]
 @Mesa int = NULL,
@@ -8999,8 +9142,9 @@ AS
 SELECT * FROM [Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque Auxiliar]
+SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro] WHERE [Loja] = @Loja ORDER BY [Código Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Deleta_Produto]
 @Código_Produto float = NULL,
@@ -9214,63 +9358,80 @@ AS
 SELECT [Código Composição], [Quantidade] FROM [Composições] WHERE [Código Composto] = @ProdutoNivel_1 AND [LOJA] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque]
+SELECT T.[Contador], T.[Terminal], T.[Local Produção], E.[Nome Estoque], T.[Operador], T.[Código Estoque], T.[Data Atualização]
+FROM [Estoque Terminais] T LEFT JOIN [Estoque Cadastro] E ON E.[Código Estoque] = T.[Código Estoque] AND E.[Loja] = T.[Loja]
+WHERE T.[Loja] = @Loja ORDER BY T.[Terminal], T.[Local Produção]
 GO
 CREATE PROCEDURE [Estoque_Terminais_Delete]
 @Contador int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Estoque] WHERE [Contador] = @Contador AND [Loja] = @Loja
+DELETE FROM [Estoque Terminais] WHERE [Contador] = @Contador AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Filtra_Grade_Numero]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the only numeric criterion is Terminal)
+SELECT T.[Contador], T.[Terminal], T.[Local Produção], E.[Nome Estoque], T.[Operador], T.[Código Estoque], T.[Data Atualização]
+FROM [Estoque Terminais] T LEFT JOIN [Estoque Cadastro] E ON E.[Código Estoque] = T.[Código Estoque] AND E.[Loja] = T.[Loja]
+WHERE T.[Loja] = @Loja AND T.[Terminal] = @BuscaRapida ORDER BY T.[Terminal], T.[Local Produção]
 GO
 CREATE PROCEDURE [Estoque_Terminais_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT T.[Contador], T.[Terminal], T.[Local Produção], E.[Nome Estoque], T.[Operador], T.[Código Estoque], T.[Data Atualização]
+FROM [Estoque Terminais] T LEFT JOIN [Estoque Cadastro] E ON E.[Código Estoque] = T.[Código Estoque] AND E.[Loja] = T.[Loja]
+WHERE T.[Loja] = @Loja
+AND ((@Pesquisa = 'Ponto de Produção' AND T.[Local Produção] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Nome Estoque' AND E.[Nome Estoque] LIKE @BuscaRapida))
+ORDER BY T.[Terminal], T.[Local Produção]
 GO
 CREATE PROCEDURE [Estoque_Terminais_Inserir]
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
 @Terminal int = NULL,
-@PontoProducao varchar(255) = NULL,
-@Estoque decimal(18,4) = NULL,
+@LocalProducao varchar(100) = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Estoque] ([Data Atualização], [Operador], [Terminal], [Loja]) VALUES (@Data_Atualização, @Operador, @Terminal, @Loja)
+INSERT INTO [Estoque Terminais] ([Data Atualização], [Operador], [Terminal], [Local Produção], [Código Estoque], [Loja])
+VALUES (@DataAtualizacao, @Operador, @Terminal, @LocalProducao, @CodigoEstoque, @Loja)
 GO
 CREATE PROCEDURE [Estoque_Terminais_Seleciona_Registro]
 @Contador int = NULL,
 @Loja int = NULL,
 @Maximo bit = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Contador IS NULL OR [Contador] = @Contador) AND (@Loja IS NULL OR [Loja] = @Loja)
+IF @Maximo = 1
+SELECT @Contador = MAX([Contador]) FROM [Estoque Terminais] WHERE [Loja] = @Loja
+SELECT T.[Contador], T.[Terminal], T.[Local Produção], E.[Nome Estoque], T.[Operador], T.[Código Estoque], T.[Data Atualização]
+FROM [Estoque Terminais] T LEFT JOIN [Estoque Cadastro] E ON E.[Código Estoque] = T.[Código Estoque] AND E.[Loja] = T.[Loja]
+WHERE T.[Contador] = @Contador AND T.[Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Update]
 @Contador int = NULL,
 @Loja int = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
 @Terminal int = NULL,
-@PontoProducao varchar(255) = NULL,
-@Estoque decimal(18,4) = NULL
+@LocalProducao varchar(100) = NULL,
+@CodigoEstoque decimal(18,4) = NULL
 AS
-UPDATE [Estoque] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Terminal] = @Terminal WHERE [Contador] = @Contador AND [Loja] = @Loja
+UPDATE [Estoque Terminais] SET [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Terminal] = @Terminal, [Local Produção] = @LocalProducao, [Código Estoque] = @CodigoEstoque
+WHERE [Contador] = @Contador AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Verifica_Repetido]
 @Terminal int = NULL,
-@PontoProducao varchar(255) = NULL,
+@LocalProducao varchar(100) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Contador] FROM [Estoque Terminais] WHERE [Terminal] = @Terminal AND [Local Produção] = @LocalProducao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Update_Registro_01_30]
 @Nome_Produto varchar(255) = NULL,
@@ -9737,190 +9898,221 @@ AS
 UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento]
+SELECT F.[Código Forma Pagamento], F.[Nome Forma Pagamento], C.[Nome Conta], F.[Plano de Contas 1], F.[Plano de Contas 2], F.[Conta p/ Depósito], F.[Operador]
+FROM [Formas de Pagamento] F LEFT JOIN [Contas Financeiras] C ON C.[Código Conta] = F.[Conta p/ Depósito] AND C.[Loja] = F.[Loja]
+WHERE F.[Loja] = @Loja ORDER BY F.[Nome Forma Pagamento]
 GO
 CREATE PROCEDURE [Formas_Pagamento_Deleta_Registro]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Formas de Pagamento] WHERE [Loja] = @Loja
+DELETE FROM [Formas de Pagamento] WHERE [Código Forma Pagamento] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Conta_Deposito]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida2 decimal(18,4) = NULL,
+@Pesquisa varchar(100) = NULL,
+@ContaDeposito int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the criterion is always Conta p/ Depósito)
+SELECT F.[Código Forma Pagamento], F.[Nome Forma Pagamento], C.[Nome Conta], F.[Plano de Contas 1], F.[Plano de Contas 2], F.[Conta p/ Depósito], F.[Operador]
+FROM [Formas de Pagamento] F LEFT JOIN [Contas Financeiras] C ON C.[Código Conta] = F.[Conta p/ Depósito] AND C.[Loja] = F.[Loja]
+WHERE F.[Loja] = @Loja AND F.[Conta p/ Depósito] = @ContaDeposito ORDER BY F.[Nome Forma Pagamento]
 GO
 CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Numero]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL,
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the only numeric criterion is Código)
+SELECT F.[Código Forma Pagamento], F.[Nome Forma Pagamento], C.[Nome Conta], F.[Plano de Contas 1], F.[Plano de Contas 2], F.[Conta p/ Depósito], F.[Operador]
+FROM [Formas de Pagamento] F LEFT JOIN [Contas Financeiras] C ON C.[Código Conta] = F.[Conta p/ Depósito] AND C.[Loja] = F.[Loja]
+WHERE F.[Loja] = @Loja AND F.[Código Forma Pagamento] = @BuscaRapida ORDER BY F.[Nome Forma Pagamento]
 GO
 CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT F.[Código Forma Pagamento], F.[Nome Forma Pagamento], C.[Nome Conta], F.[Plano de Contas 1], F.[Plano de Contas 2], F.[Conta p/ Depósito], F.[Operador]
+FROM [Formas de Pagamento] F LEFT JOIN [Contas Financeiras] C ON C.[Código Conta] = F.[Conta p/ Depósito] AND C.[Loja] = F.[Loja]
+WHERE F.[Loja] = @Loja
+AND ((@Pesquisa = 'Forma de Pagamento' AND F.[Nome Forma Pagamento] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Plano de Contas 1' AND F.[Plano de Contas 1] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Plano de Contas 2' AND F.[Plano de Contas 2] LIKE @BuscaRapida))
+ORDER BY F.[Nome Forma Pagamento]
 GO
 CREATE PROCEDURE [Formas_Pagamento_Inserir]
-@Pagamento varchar(255) = NULL,
-@ContaDeposito decimal(18,4) = NULL,
-@PlanoContas1 varchar(255) = NULL,
-@PlanoContas2 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@NomeFormaPagamento varchar(100) = NULL,
+@ContaDeposito int = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Formas de Pagamento] ([Operador], [Loja]) VALUES (@Operador, @Loja)
+DECLARE @Codigo int
+SELECT @Codigo = ISNULL(MAX([Código Forma Pagamento]), 0) + 1 FROM [Formas de Pagamento] WHERE [Loja] = @Loja
+INSERT INTO [Formas de Pagamento] ([Código Forma Pagamento], [Nome Forma Pagamento], [Conta p/ Depósito], [Plano de Contas 1], [Plano de Contas 2], [Operador], [Data Atualização], [Loja])
+VALUES (@Codigo, @NomeFormaPagamento, @ContaDeposito, @PlanoContas1, @PlanoContas2, @Operador, GETDATE(), @Loja)
 GO
 CREATE PROCEDURE [Formas_Pagamento_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Formas de Pagamento] WHERE [Código Forma Pagamento] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Seleciona_Registro_Maximo]
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Formas de Pagamento] WHERE [Loja] = @Loja AND [Código Forma Pagamento] = (SELECT MAX([Código Forma Pagamento]) FROM [Formas de Pagamento] WHERE [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Formas_Pagamento_Update]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL,
-@Pagamento varchar(255) = NULL,
-@ContaDeposito decimal(18,4) = NULL,
-@PlanoContas1 varchar(255) = NULL,
-@PlanoContas2 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@p8 datetime = NULL
+@NomeFormaPagamento varchar(100) = NULL,
+@ContaDeposito int = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Formas de Pagamento] SET [Operador] = @Operador WHERE [Loja] = @Loja
+UPDATE [Formas de Pagamento] SET [Nome Forma Pagamento] = @NomeFormaPagamento, [Conta p/ Depósito] = @ContaDeposito, [Plano de Contas 1] = @PlanoContas1, [Plano de Contas 2] = @PlanoContas2, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao
+WHERE [Código Forma Pagamento] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Verifica_Cadastrada]
-@Pagamento varchar(255) = NULL,
+@NomeFormaPagamento varchar(100) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Forma Pagamento] FROM [Formas de Pagamento] WHERE [Nome Forma Pagamento] = @NomeFormaPagamento AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Fornecedores_Carrega_Grade]
 AS
-SELECT * FROM [Fornecedores]
+SELECT [Código Fornecedor], [Nome Fornecedor], [DDD], [Telefone], [Estado], [Cidade] FROM [Fornecedores] ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Fornecedores_Delete_Registro]
-@Código_Fornecedor int = NULL
+@CodigoFornecedor int = NULL
 AS
-DELETE FROM [Fornecedores] WHERE [Código Fornecedor] = @Código_Fornecedor
+DELETE FROM [Fornecedores] WHERE [Código Fornecedor] = @CodigoFornecedor
 GO
 CREATE PROCEDURE [Fornecedores_Filtra_Grade_Codigo]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Fornecedores]
+-- unused: @Pesquisa (the only numeric criterion is Código Fornecedor)
+SELECT [Código Fornecedor], [Nome Fornecedor], [DDD], [Telefone], [Estado], [Cidade] FROM [Fornecedores]
+WHERE [Código Fornecedor] = @BuscaRapida ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Fornecedores_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(20) = NULL
 AS
-SELECT * FROM [Fornecedores]
+SELECT [Código Fornecedor], [Nome Fornecedor], [DDD], [Telefone], [Estado], [Cidade] FROM [Fornecedores]
+WHERE (@Pesquisa = 'DDD' AND [DDD] = @BuscaRapida) OR (@Pesquisa = 'Telefone' AND [Telefone] = @BuscaRapida)
+ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Fornecedores_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Fornecedores]
+SELECT [Código Fornecedor], [Nome Fornecedor], [DDD], [Telefone], [Estado], [Cidade] FROM [Fornecedores]
+WHERE (@Pesquisa = 'Nome Fornecedor' AND [Nome Fornecedor] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'UF' AND [Estado] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Cidade' AND [Cidade] LIKE @BuscaRapida)
+ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Fornecedores_Inserir_Registro]
-@GUID varchar(255) = NULL,
-@Nome_Fornecedor varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Endereço varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@CEP varchar(255) = NULL,
-@DDI varchar(255) = NULL,
-@País varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
-@e_mail varchar(255) = NULL,
-@Contato varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@Mala_Direta varchar(255) = NULL,
-@Observação varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@www varchar(255) = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL,
-@Numero int = NULL,
+@GUID varchar(50) = NULL,
+@NomeFornecedor varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@DDI varchar(100) = NULL,
+@Pais varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@Email varchar(255) = NULL,
+@Contato varchar(100) = NULL,
+@CNPJ varchar(100) = NULL,
+@MalaDireta varchar(100) = NULL,
+@Observacao varchar(255) = NULL,
+@InscricaoEstadual varchar(20) = NULL,
+@www varchar(100) = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado varchar(20) = NULL,
+@Numero varchar(20) = NULL,
 @Complemento varchar(255) = NULL
 AS
-INSERT INTO [Fornecedores] ([Nome Fornecedor], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [e-mail], [Contato], [Mala Direta], [Observação], [www], [Numero], [Complemento]) VALUES (@Nome_Fornecedor, @Operador, @Endereço, @Bairro, @Cidade, @Estado, @CEP, @DDI, @País, @DDD, @Telefone, @Fax, @e_mail, @Contato, @Mala_Direta, @Observação, @www, @Numero, @Complemento)
+DECLARE @CodigoFornecedor int
+SELECT @CodigoFornecedor = ISNULL(MAX([Código Fornecedor]), 0) + 1 FROM [Fornecedores]
+INSERT INTO [Fornecedores] ([Código Fornecedor], [GUID], [Nome Fornecedor], [Operador], [Data Atualização], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [e-mail], [Contato], [CGC], [Mala Direta], [Observação], [Inscrição Estadual], [www], [Plano de Contas], [Plano de Contas 2], [IBGE Cidade], [IBGE Estado], [Numero], [Complemento])
+VALUES (@CodigoFornecedor, @GUID, @NomeFornecedor, @Operador, GETDATE(), @Endereco, @Bairro, @Cidade, @Estado, @CEP, @DDI, @Pais, @DDD, @Telefone, @Fax, @Email, @Contato, @CNPJ, @MalaDireta, @Observacao, @InscricaoEstadual, @www, @PlanoContas1, @PlanoContas2, @IBGECidade, NULLIF(@IBGEEstado, ''), NULLIF(@Numero, ''), @Complemento)
 GO
 CREATE PROCEDURE [Fornecedores_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL
+@CodigoFornecedor int = NULL
 AS
-SELECT * FROM [Fornecedores]
+SELECT * FROM [Fornecedores] WHERE [Código Fornecedor] = @CodigoFornecedor
 GO
 CREATE PROCEDURE [Fornecedores_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Fornecedores]
+SELECT * FROM [Fornecedores] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Fornecedores_Update_Registro]
-@Nome_Fornecedor varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Endereço varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@CEP varchar(255) = NULL,
-@DDI varchar(255) = NULL,
-@País varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
-@e_mail varchar(255) = NULL,
-@Contato varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@Mala_Direta varchar(255) = NULL,
-@Observação varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@www varchar(255) = NULL,
-@Código_Fornecedor int = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL,
-@Numero int = NULL,
+@NomeFornecedor varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@DDI varchar(100) = NULL,
+@Pais varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@Email varchar(255) = NULL,
+@Contato varchar(100) = NULL,
+@CNPJ varchar(100) = NULL,
+@MalaDireta varchar(100) = NULL,
+@Observacao varchar(255) = NULL,
+@InscricaoEstadual varchar(20) = NULL,
+@www varchar(100) = NULL,
+@CodigoFornecedor int = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado varchar(20) = NULL,
+@Numero varchar(20) = NULL,
 @Complemento varchar(255) = NULL
 AS
-UPDATE [Fornecedores] SET [Nome Fornecedor] = @Nome_Fornecedor, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @País, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [e-mail] = @e_mail, [Contato] = @Contato, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [www] = @www, [Complemento] = @Complemento WHERE [Código Fornecedor] = @Código_Fornecedor AND [Numero] = @Numero
+UPDATE [Fornecedores] SET [Nome Fornecedor] = @NomeFornecedor, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Endereço] = @Endereco, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @Pais, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [e-mail] = @Email, [Contato] = @Contato, [CGC] = @CNPJ, [Mala Direta] = @MalaDireta, [Observação] = @Observacao, [Inscrição Estadual] = @InscricaoEstadual, [www] = @www, [Plano de Contas] = @PlanoContas1, [Plano de Contas 2] = @PlanoContas2, [IBGE Cidade] = @IBGECidade, [IBGE Estado] = NULLIF(@IBGEEstado, ''), [Numero] = NULLIF(@Numero, ''), [Complemento] = @Complemento
+WHERE [Código Fornecedor] = @CodigoFornecedor
 GO
 CREATE PROCEDURE [FTP_GravaLog]
-@Tipo_Acao int = NULL,
-@SQL text = NULL,
-@Data_Inicio datetime = NULL,
-@Data_Termino datetime = NULL,
-@SQL2 decimal(18,4) = NULL,
-@Erro_Ftp varchar(255) = NULL
+@TipoAcao int = NULL,
+@Arquivo varchar(255) = NULL,
+@DataInicio datetime = NULL,
+@DataTermino datetime = NULL,
+@Status int = NULL,
+@ErroFtp varchar(255) = NULL
 AS
-SELECT * FROM [FTP]
+INSERT INTO [FTP] ([Tipo Acao], [Arquivo], [Data Inicio], [Data Termino], [Status], [Erro Ftp]) VALUES (@TipoAcao, @Arquivo, @DataInicio, @DataTermino, @Status, @ErroFtp)
 GO
 CREATE PROCEDURE [FTP_Inserir]
-@SQL text = NULL,
-@SQL2 varchar(255) = NULL,
-@SQL3 varchar(255) = NULL,
+@Servidor varchar(255) = NULL,
+@Usuario varchar(100) = NULL,
+@Senha varchar(100) = NULL,
 @Porta int = NULL
 AS
-INSERT INTO [FTP] ([SQL], [Porta]) VALUES (@SQL, @Porta)
+INSERT INTO [FTP Servidor] ([Servidor], [Usuario], [Senha], [Porta]) VALUES (@Servidor, @Usuario, @Senha, @Porta)
 GO
 CREATE PROCEDURE [Funcionario_Seleciona_Nome]
 @Codigo float = NULL,
@@ -9929,33 +10121,51 @@ AS
 SELECT * FROM [Funcionários] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Funcionarios_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários]
+SELECT [Código Funcionário], [Nome Funcionário], [Habilitado], [Comissão], [DDD], [Telefone]
+FROM [Funcionários] WHERE [Loja] = @Loja ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Delete_Registro]
-@Código_Funcionário int = NULL
+@CodigoFuncionario int = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Funcionários] WHERE [Código Funcionário] = @Código_Funcionário
+DELETE FROM [Funcionários] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Funcionarios_Filtra_Grade_Codigo]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Funcionário], [Nome Funcionário], [Habilitado], [Comissão], [DDD], [Telefone]
+FROM [Funcionários]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Código Funcionário' AND [Código Funcionário] = @BuscaRapida)
+  OR (@Pesquisa = 'Comissão' AND [Comissão] = @BuscaRapida))
+ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Filtra_Grade_Numerico]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Funcionário], [Nome Funcionário], [Habilitado], [Comissão], [DDD], [Telefone]
+FROM [Funcionários]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'DDD' AND [DDD] = @BuscaRapida)
+  OR (@Pesquisa = 'Telefone' AND [Telefone] = @BuscaRapida))
+ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários]
+-- unused: @Pesquisa (the only text criterion is Nome Funcionário)
+SELECT [Código Funcionário], [Nome Funcionário], [Habilitado], [Comissão], [DDD], [Telefone]
+FROM [Funcionários]
+WHERE [Loja] = @Loja AND [Nome Funcionário] LIKE @BuscaRapida
+ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Inserir_Registro_01_26]
 @STR varchar(255) = NULL,
@@ -9995,9 +10205,10 @@ AS
 INSERT INTO [Funcionários] ([Agente]) VALUES (@Agente)
 GO
 CREATE PROCEDURE [Funcionarios_Seleciona_Registro]
-@Codigo float = NULL
+@CodigoFuncionario int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [Funcionários] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Funcionarios_Update_Registro_01_26]
 @Nome_Funcionário varchar(255) = NULL,
@@ -10037,15 +10248,16 @@ AS
 UPDATE [Funcionários] SET [Nome Funcionário] = @Nome_Funcionário, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [Telefone] = @Telefone, [Carteira Profissional] = @Carteira_Profissional, [CPF] = @CPF, [Setor] = @Setor, [Cargo] = @Cargo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Data Admissão] = @Data_Admissão, [Data Demissão] = @Data_Demissão, [Habilitado] = @Habilitado, [Observação] = @Observação, [Comissão] = @Comissão, [Tablita] = @Tablita, [Mão Touch Screen] = @Mão_Touch_Screen, [DDD] = @DDD, [Perfil] = @Perfil, [Repique] = @Repique, [Complemento] = @Complemento, [Agente] = @Agente WHERE [Código Funcionário] = @Código_Funcionário AND [Loja] = @Loja AND [Numero] = @Numero
 GO
 CREATE PROCEDURE [Funcionarios_Verifica_Codigo_Existente]
-@Código_Funcionário int = NULL,
+@CodigoFuncionario int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Funcionário] FROM [Funcionários] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Funcionarios_Verifica_Senha]
-@Código_Funcionário int = NULL
+@CodigoFuncionario int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário)
+SELECT [Código Funcionário], [Nome Funcionário], [Senha] FROM [Funcionários] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [FuncionariosAcessoDelete]
 @Código_Funcionário int = NULL,
@@ -10201,8 +10413,10 @@ AS
 INSERT INTO [Giro de Mesas] ([Código Loja], [Data Caixa], [Mesa], [Faturamento]) VALUES (@Código_Loja, @Data_Caixa, @Mesa, @Faturamento)
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Grupo Subgrupo]
+SELECT [Código], [Grupo], [Descrição], [Operador], [Exibir na Venda], [Pedido Completo], [Ordem]
+FROM [Grupo Subgrupo] WHERE [Loja] = @Loja ORDER BY [Grupo], [Ordem], [Descrição]
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Delete_Registro]
 @Código int = NULL
@@ -10316,8 +10530,10 @@ AS
 UPDATE [Imprime Monitor] SET [Observação] = @Observação, [deleta] = @deleta WHERE [codigo] = @codigo AND [Código Produto] = @Código_Produto AND [contador] = @contador
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [IntegracaoPedidosOnline]
+SELECT [CodigoIntegracao], [NomeIntegracao], [Comissao], [TipoComissao], [GerarContasAPagar], [DiaMesFechamentoFatura], [DiaMesVencimento]
+FROM [IntegracaoPedidosOnline] WHERE [Loja] = @Loja ORDER BY [CodigoIntegracao]
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Delete_Registro]
 @Codigo decimal(18,4) = NULL,
@@ -10714,72 +10930,91 @@ INSERT INTO [Livros Fiscais] ([Nº Serie ECF], [EmitirLeituraMensal], [Loja], [N
 GO
 CREATE PROCEDURE [Lojas_Carrega_Grade]
 AS
-SELECT * FROM [Lojas]
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja], [DDD], [Telefone], [Estado], [Cidade] FROM [Lojas] ORDER BY [Código Loja]
 GO
 CREATE PROCEDURE [Lojas_Delete_Registro]
+@CodigoLoja int = NULL
 AS
-DELETE FROM [Lojas]
+DELETE FROM [Lojas] WHERE [Código Loja] = @CodigoLoja
 GO
 CREATE PROCEDURE [Lojas_Filtra_Grade_Codigo]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Lojas]
+-- unused: @Pesquisa (the only numeric criterion is Código Loja)
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja], [DDD], [Telefone], [Estado], [Cidade] FROM [Lojas] WHERE [Código Loja] = @BuscaRapida
 GO
 CREATE PROCEDURE [Lojas_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(20) = NULL
 AS
-SELECT * FROM [Lojas]
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja], [DDD], [Telefone], [Estado], [Cidade] FROM [Lojas]
+WHERE (@Pesquisa = 'DDD' AND [DDD] = @BuscaRapida) OR (@Pesquisa = 'Telefone' AND [Telefone] = @BuscaRapida)
+ORDER BY [Código Loja]
 GO
 CREATE PROCEDURE [Lojas_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Lojas]
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja], [DDD], [Telefone], [Estado], [Cidade] FROM [Lojas]
+WHERE (@Pesquisa = 'Nome Loja' AND [NOME LOJA] LIKE @BuscaRapida) OR (@Pesquisa = 'UF' AND [Estado] LIKE @BuscaRapida) OR (@Pesquisa = 'Cidade' AND [Cidade] LIKE @BuscaRapida)
+ORDER BY [Código Loja]
 GO
 CREATE PROCEDURE [Lojas_Inserir_Registro_01_24]
-@Loja int = NULL,
-@NOME_LOJA varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Taxa_Franquia varchar(255) = NULL,
-@Taxa_Propaganda varchar(255) = NULL,
-@Endereço varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@CEP varchar(255) = NULL,
-@DDI varchar(255) = NULL,
-@País varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@IM varchar(255) = NULL,
-@Contato varchar(255) = NULL,
-@E_mail varchar(255) = NULL,
-@Observação varchar(255) = NULL,
-@Webservice varchar(255) = NULL,
+@CodigoLoja int = NULL,
+@NomeLoja varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@TaxaFranquia varchar(100) = NULL,
+@TaxaPropaganda varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@DDI varchar(100) = NULL,
+@Pais varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@CNPJ varchar(20) = NULL,
+@InscricaoEstadual varchar(20) = NULL,
+@InscricaoMunicipal varchar(20) = NULL,
+@Contato varchar(100) = NULL,
+@Email varchar(255) = NULL,
+@Observacao varchar(255) = NULL,
+@EnderecoWebservice varchar(255) = NULL,
 @Numero int = NULL,
 @Complemento varchar(255) = NULL,
-@Razão_Social varchar(255) = NULL,
-@Ambiente varchar(255) = NULL,
-@Metragem varchar(255) = NULL,
-@Data_Abertura datetime = NULL,
-@Vencimento_Contrato varchar(255) = NULL,
-@Cidade2 decimal(18,4) = NULL,
-@Estado2 decimal(18,4) = NULL,
-@SelectedIndex decimal(18,4) = NULL,
-@usa_fli bit = NULL,
-@MODELO varchar(255) = NULL,
-@AREA varchar(255) = NULL,
-@Contabilista varchar(255) = NULL,
-@Num_NFe_Atual varchar(255) = NULL,
-@NFe_Num_Atual_NF varchar(255) = NULL,
-@x01cbNFe_Certificado varchar(255) = NULL
+@RazaoSocial varchar(100) = NULL,
+@Ambiente varchar(100) = NULL,
+@Metragem varchar(100) = NULL,
+@DataAbertura datetime = NULL,
+@VencimentoContrato varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado decimal(18,4) = NULL,
+@CRT varchar(100) = NULL,
+@UsaFLI bit = NULL,
+@ModeloLoja varchar(50) = NULL,
+@CodigoArea int = NULL,
+@CRCContador varchar(100) = NULL,
+@NFeSerie varchar(50) = NULL,
+@NFeNumeroAtual varchar(100) = NULL,
+@NFeCertificado varchar(100) = NULL,
+@AliquotaSN varchar(100) = NULL,
+@CNAE varchar(100) = NULL,
+@ReceberEmail varchar(255) = NULL,
+@NomeAgenciaBancaria varchar(100) = NULL,
+@CodigoBanco int = NULL,
+@AgenciaBancaria varchar(100) = NULL,
+@DigitoAgencia varchar(100) = NULL,
+@ContaCorrente varchar(100) = NULL,
+@DigitoContaCorrente varchar(100) = NULL,
+@NomeProprietarioContaCorrente varchar(100) = NULL,
+@DocIdentificacaoProprietarioConta varchar(100) = NULL,
+@Central bit = NULL
 AS
-INSERT INTO [Lojas] ([Loja], [NOME LOJA], [Operador], [Taxa Franquia], [Taxa Propaganda], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [CNPJ], [Contato], [E-mail], [Observação], [Numero], [Complemento], [Razão Social], [Ambiente], [Metragem], [Data Abertura], [Vencimento Contrato], [usa_fli], [MODELO], [AREA], [Num_NFe_Atual]) VALUES (@Loja, @NOME_LOJA, @Operador, @Taxa_Franquia, @Taxa_Propaganda, @Endereço, @Bairro, @Cidade, @Estado, @CEP, @DDI, @País, @DDD, @Telefone, @Fax, @CNPJ, @Contato, @E_mail, @Observação, @Numero, @Complemento, @Razão_Social, @Ambiente, @Metragem, @Data_Abertura, @Vencimento_Contrato, @usa_fli, @MODELO, @AREA, @Num_NFe_Atual)
+INSERT INTO [Lojas] ([Loja], [Data Atualização], [Código Loja], [NOME LOJA], [Operador], [Taxa Franquia], [Taxa Propaganda], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [CNPJ], [Inscrição Estadual], [InscricaoMunicipal], [Contato], [E-mail], [Observação], [Endereco de Webservice], [Número], [Complemento], [Razão Social], [Ambiente], [Metragem], [Data Abertura], [Vencimento Contrato], [IBGE Cidade], [IBGE Estado], [CRT], [usa_fli], [ID_MODELOLOJA], [CODIGO_AREA], [CRC_Contador], [SERIE], [Num_NFe_Atual], [NOMECERTIFICADO], [AliquotaSN], [CNAE], [ReceberEmail], [NomeAgenciaBancaria], [CodigoBanco], [AgenciaBancaria], [DigitoAgencia], [ContaCorrente], [DigitoContaCorrente], [NomeProprietarioContaCorrente], [DocIdentificacaoProprietarioConta], [Central])
+VALUES (@CodigoLoja, GETDATE(), @CodigoLoja, @NomeLoja, @Operador, @TaxaFranquia, @TaxaPropaganda, @Endereco, @Bairro, @Cidade, @Estado, @CEP, @DDI, @Pais, @DDD, @Telefone, @Fax, @CNPJ, @InscricaoEstadual, @InscricaoMunicipal, @Contato, @Email, @Observacao, @EnderecoWebservice, @Numero, @Complemento, @RazaoSocial, @Ambiente, @Metragem, @DataAbertura, @VencimentoContrato, @IBGECidade, @IBGEEstado, @CRT, @UsaFLI, @ModeloLoja, @CodigoArea, @CRCContador, @NFeSerie, @NFeNumeroAtual, @NFeCertificado, @AliquotaSN, @CNAE, @ReceberEmail, @NomeAgenciaBancaria, @CodigoBanco, @AgenciaBancaria, @DigitoAgencia, @ContaCorrente, @DigitoContaCorrente, @NomeProprietarioContaCorrente, @DocIdentificacaoProprietarioConta, @Central)
 GO
 CREATE PROCEDURE [LOJAS_Listar]
 @Código_Loja int = NULL
@@ -10787,63 +11022,81 @@ AS
 SELECT * FROM [Lojas] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [Lojas_Seleciona_Ambiente]
-@p1 decimal(18,4) = NULL
+@CodigoLoja int = 0
 AS
-SELECT * FROM [Lojas]
+-- @CodigoLoja 0: the environments of every store
+SELECT DISTINCT [Ambiente] FROM [Lojas] WHERE [Ambiente] IS NOT NULL AND (ISNULL(@CodigoLoja, 0) = 0 OR [Código Loja] = @CodigoLoja) ORDER BY [Ambiente]
 GO
 CREATE PROCEDURE [Lojas_Seleciona_Registro]
-@Loja int = NULL
+@CodigoLoja int = NULL
 AS
-SELECT * FROM [Lojas] WHERE (@Loja IS NULL OR [Código Loja] = @Loja)
+SELECT * FROM [Lojas] WHERE [Código Loja] = @CodigoLoja
 GO
 CREATE PROCEDURE [Lojas_Update_Registro_01_24]
-@Loja int = NULL,
-@NOME_LOJA varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Taxa_Franquia varchar(255) = NULL,
-@Taxa_Propaganda varchar(255) = NULL,
-@Endereço varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@CEP varchar(255) = NULL,
-@DDI varchar(255) = NULL,
-@País varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@IM varchar(255) = NULL,
-@Contato varchar(255) = NULL,
-@E_mail varchar(255) = NULL,
-@Observação varchar(255) = NULL,
-@Webservice varchar(255) = NULL,
+@CodigoLoja int = NULL,
+@NomeLoja varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@TaxaFranquia varchar(100) = NULL,
+@TaxaPropaganda varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@DDI varchar(100) = NULL,
+@Pais varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@CNPJ varchar(20) = NULL,
+@InscricaoEstadual varchar(20) = NULL,
+@InscricaoMunicipal varchar(20) = NULL,
+@Contato varchar(100) = NULL,
+@Email varchar(255) = NULL,
+@Observacao varchar(255) = NULL,
+@EnderecoWebservice varchar(255) = NULL,
 @Numero int = NULL,
 @Complemento varchar(255) = NULL,
-@Razão_Social varchar(255) = NULL,
-@Ambiente varchar(255) = NULL,
-@Metragem varchar(255) = NULL,
-@Data_Abertura datetime = NULL,
-@Vencimento_Contrato varchar(255) = NULL,
-@Cidade2 decimal(18,4) = NULL,
-@Estado2 decimal(18,4) = NULL,
-@SelectedIndex decimal(18,4) = NULL,
-@usa_fli bit = NULL,
-@MODELO varchar(255) = NULL,
-@AREA varchar(255) = NULL,
-@Contabilista varchar(255) = NULL,
-@Num_NFe_Atual varchar(255) = NULL,
-@NFe_Num_Atual_NF varchar(255) = NULL,
-@NFe_Certificado varchar(255) = NULL
+@RazaoSocial varchar(100) = NULL,
+@Ambiente varchar(100) = NULL,
+@Metragem varchar(100) = NULL,
+@DataAbertura datetime = NULL,
+@VencimentoContrato varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado decimal(18,4) = NULL,
+@CRT varchar(100) = NULL,
+@UsaFLI bit = NULL,
+@ModeloLoja varchar(50) = NULL,
+@CodigoArea int = NULL,
+@CRCContador varchar(100) = NULL,
+@NFeSerie varchar(50) = NULL,
+@NFeNumeroAtual varchar(100) = NULL,
+@NFeCertificado varchar(100) = NULL,
+@AliquotaSN varchar(100) = NULL,
+@CNAE varchar(100) = NULL,
+@AtualizaNumeroNFe bit = NULL,
+@ReceberEmail varchar(255) = NULL,
+@NomeAgenciaBancaria varchar(100) = NULL,
+@CodigoBanco int = NULL,
+@AgenciaBancaria varchar(100) = NULL,
+@DigitoAgencia varchar(100) = NULL,
+@ContaCorrente varchar(100) = NULL,
+@DigitoContaCorrente varchar(100) = NULL,
+@NomeProprietarioContaCorrente varchar(100) = NULL,
+@DocIdentificacaoProprietarioConta varchar(100) = NULL,
+@Central bit = NULL
 AS
-UPDATE [Lojas] SET [NOME LOJA] = @NOME_LOJA, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Taxa Franquia] = @Taxa_Franquia, [Taxa Propaganda] = @Taxa_Propaganda, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @País, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [CNPJ] = @CNPJ, [Contato] = @Contato, [E-mail] = @E_mail, [Observação] = @Observação, [Complemento] = @Complemento, [Razão Social] = @Razão_Social, [Ambiente] = @Ambiente, [Metragem] = @Metragem, [Data Abertura] = @Data_Abertura, [Vencimento Contrato] = @Vencimento_Contrato, [usa_fli] = @usa_fli, [MODELO] = @MODELO, [AREA] = @AREA, [Num_NFe_Atual] = @Num_NFe_Atual WHERE [Loja] = @Loja AND [Numero] = @Numero
+-- @AtualizaNumeroNFe 1: the NF-e number was edited and is written too
+UPDATE [Lojas] SET [NOME LOJA] = @NomeLoja, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Taxa Franquia] = @TaxaFranquia, [Taxa Propaganda] = @TaxaPropaganda, [Endereço] = @Endereco, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @Pais, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [CNPJ] = @CNPJ, [Inscrição Estadual] = @InscricaoEstadual, [InscricaoMunicipal] = @InscricaoMunicipal, [Contato] = @Contato, [E-mail] = @Email, [Observação] = @Observacao, [Endereco de Webservice] = @EnderecoWebservice, [Número] = @Numero, [Complemento] = @Complemento, [Razão Social] = @RazaoSocial, [Ambiente] = @Ambiente, [Metragem] = @Metragem, [Data Abertura] = @DataAbertura, [Vencimento Contrato] = @VencimentoContrato, [IBGE Cidade] = @IBGECidade, [IBGE Estado] = @IBGEEstado, [CRT] = @CRT, [usa_fli] = @UsaFLI, [ID_MODELOLOJA] = @ModeloLoja, [CODIGO_AREA] = @CodigoArea, [CRC_Contador] = @CRCContador, [SERIE] = @NFeSerie, [NOMECERTIFICADO] = @NFeCertificado, [AliquotaSN] = @AliquotaSN, [CNAE] = @CNAE, [ReceberEmail] = @ReceberEmail, [NomeAgenciaBancaria] = @NomeAgenciaBancaria, [CodigoBanco] = @CodigoBanco, [AgenciaBancaria] = @AgenciaBancaria, [DigitoAgencia] = @DigitoAgencia, [ContaCorrente] = @ContaCorrente, [DigitoContaCorrente] = @DigitoContaCorrente, [NomeProprietarioContaCorrente] = @NomeProprietarioContaCorrente, [DocIdentificacaoProprietarioConta] = @DocIdentificacaoProprietarioConta, [Central] = @Central
+WHERE [Código Loja] = @CodigoLoja
+IF @AtualizaNumeroNFe = 1
+UPDATE [Lojas] SET [Num_NFe_Atual] = @NFeNumeroAtual WHERE [Código Loja] = @CodigoLoja
 GO
 CREATE PROCEDURE [Lojas_Verifica_Codigo_Existente]
-@Loja int = NULL
+@CodigoLoja int = NULL
 AS
-SELECT * FROM [Lojas] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Loja] FROM [Lojas] WHERE [Código Loja] = @CodigoLoja
 GO
 CREATE PROCEDURE [LojasSelecionaRelatorios]
 AS
@@ -10875,8 +11128,10 @@ AS
 INSERT INTO [Mapa Resumo] ([Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB]) VALUES (@Nº_Serie_ECF, @MF_Adicional, @Tipo_ECF, @Marca_ECF, @Modelo_ECF, @Versao_do_SB)
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select]
+@Loja int = NULL
 AS
-SELECT * FROM [Mapa Resumo]
+SELECT [Data Movimento], [Nº Serie ECF], [Nº ECF], [Marca ECF], [Modelo ECF], [Tipo ECF], [COO], [CRO], [CRZ], [Data/Hora Emissao Z], [Nº Caixa], [ID]
+FROM [Mapa Resumo] WHERE [Código Loja] = @Loja ORDER BY [Data Movimento] DESC, [ID] DESC
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select_Um]
 @Codigo varchar(255) = NULL,
@@ -10979,8 +11234,9 @@ AS
 UPDATE [Mapa Resumo] SET [Data Movimento] = @Data_Movimento, [Tipo ECF] = @Tipo_ECF, [Marca ECF] = @Marca_ECF, [Modelo ECF] = @Modelo_ECF, [CRZ] = @CRZ, [COO] = @COO, [CRO] = @CRO, [Data/Hora Emissao Z] = @Data_Hora_Emissao_Z, [Venda Bruta] = @Venda_Bruta, [Totalizador Geral] = @Totalizador_Geral, [TP 01] = @TP_01, [TP 02] = @TP_02, [TP 03] = @TP_03, [TP 04] = @TP_04, [TP 05] = @TP_05, [TP 06] = @TP_06, [TP 07] = @TP_07, [TP 08] = @TP_08, [TP 09] = @TP_09, [TP 10] = @TP_10, [TP 11] = @TP_11, [TP 12] = @TP_12, [TP 13] = @TP_13, [TP 14] = @TP_14, [TP 15] = @TP_15, [TP 16] = @TP_16, [Totalizador de Insencao de ICMS] = @Totalizador_de_Insencao_de_ICMS, [Totalizador de Nao Incidencia de ICMS] = @Totalizador_de_Nao_Incidencia_de_ICMS, [Totalizador de Substituicao Tributaria de ICMS] = @Totalizador_de_Substituicao_Tributaria_de_ICMS, [Totalizador de Insencao de ISSQN] = @Totalizador_de_Insencao_de_ISSQN, [Totalizador de Nao Incidencia de ISSQN] = @Totalizador_de_Nao_Incidencia_de_ISSQN, [Totalizador de Substituicao Tributaria de ISSQN] = @Totalizador_de_Substituicao_Tributaria_de_ISSQN, [Totalizador de Acrescimos em ICMS] = @Totalizador_de_Acrescimos_em_ICMS, [Totalizador de Acrescimos em ISSQN] = @Totalizador_de_Acrescimos_em_ISSQN, [Totalizador de Sangria] = @Totalizador_de_Sangria, [Totalizador de Suprimento] = @Totalizador_de_Suprimento, [Venda Líquida] = @Venda_Líquida WHERE [ID] = @ID AND [Nº Serie ECF] = @Nº_Serie_ECF AND [Nº Ordem Usuario] = @Nº_Ordem_Usuario
 GO
 CREATE PROCEDURE [MapaMesaSelecionaUltimoPedido]
+@Mesa int = NULL
 AS
-SELECT * FROM [pedido]
+SELECT MAX([Data/Hora]) AS [Data/Hora] FROM [Movimentação] WHERE [MESA] = @Mesa AND ISNULL([Encerrado], 0) = 0
 GO
 CREATE PROCEDURE [MapaResumo_DeletarDuplicados]
 @Function varchar(255) = NULL
@@ -11105,92 +11361,111 @@ SELECT * FROM [Monitor]
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Carrega_Grade]
 AS
-SELECT * FROM [Motivos Cancelamento]
+SELECT [Código Cancelamento], [Cancelamento], [Operador], [Data Atualização] FROM [Motivos Cancelamento] ORDER BY [Cancelamento]
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Delete_Registro]
-@Código_Cancelamento int = NULL
+@CodigoCancelamento int = NULL
 AS
-DELETE FROM [Motivos Cancelamento] WHERE [Código Cancelamento] = @Código_Cancelamento
+DELETE FROM [Motivos Cancelamento] WHERE [Código Cancelamento] = @CodigoCancelamento
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Motivos Cancelamento]
+-- unused: @Pesquisa (the only numeric criterion is Código Cancelamento)
+SELECT [Código Cancelamento], [Cancelamento], [Operador], [Data Atualização] FROM [Motivos Cancelamento]
+WHERE [Código Cancelamento] = @BuscaRapida ORDER BY [Cancelamento]
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Motivos Cancelamento]
+SELECT [Código Cancelamento], [Cancelamento], [Operador], [Data Atualização] FROM [Motivos Cancelamento]
+WHERE (@Pesquisa = 'Motivo' AND [Cancelamento] LIKE @BuscaRapida) OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida)
+ORDER BY [Cancelamento]
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Inserir_Registro]
-@NomeMotivo varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@GUID varchar(255) = NULL
+@Motivo varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@GUID varchar(50) = NULL
 AS
-INSERT INTO [Motivos Cancelamento] ([Operador]) VALUES (@Operador)
+DECLARE @CodigoCancelamento int
+SELECT @CodigoCancelamento = ISNULL(MAX([Código Cancelamento]), 0) + 1 FROM [Motivos Cancelamento]
+INSERT INTO [Motivos Cancelamento] ([Código Cancelamento], [Cancelamento], [Operador], [Data Atualização], [GUID])
+VALUES (@CodigoCancelamento, @Motivo, @Operador, GETDATE(), @GUID)
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Seleciona_Registro]
-@Código_Cancelamento int = NULL
+@CodigoCancelamento int = NULL
 AS
-SELECT * FROM [Motivos Cancelamento] WHERE (@Código_Cancelamento IS NULL OR [Código Cancelamento] = @Código_Cancelamento)
+SELECT * FROM [Motivos Cancelamento] WHERE [Código Cancelamento] = @CodigoCancelamento
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Seleciona_Registro_GUID]
-@Código_Cancelamento int = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Motivos Cancelamento] WHERE (@Código_Cancelamento IS NULL OR [Código Cancelamento] = @Código_Cancelamento)
+SELECT * FROM [Motivos Cancelamento] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Update_Registro]
-@NomeMotivo varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Código_Cancelamento int = NULL
+@Motivo varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@CodigoCancelamento int = NULL
 AS
-UPDATE [Motivos Cancelamento] SET [Operador] = @Operador, [Data Atualização] = @Data_Atualização WHERE [Código Cancelamento] = @Código_Cancelamento
+UPDATE [Motivos Cancelamento] SET [Cancelamento] = @Motivo, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao WHERE [Código Cancelamento] = @CodigoCancelamento
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Carrega_Grade]
 AS
-SELECT * FROM [Motivos Pontos Franquia]
+SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto], [Operador], [Data Atualização] FROM [Motivos Pontos Franquia] ORDER BY [Nome Motivo]
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Delete_Registro]
+@CodigoMotivo int = NULL
 AS
-DELETE FROM [Motivos Pontos Franquia]
+DELETE FROM [Motivos Pontos Franquia] WHERE [Código Motivo] = @CodigoMotivo
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Filtra_Grade_Numero]
-@Pesquisa varchar(255) = NULL,
-@Busca_Rapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida decimal(18,4) = NULL
 AS
-SELECT * FROM [Motivos Pontos Franquia]
+SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto], [Operador], [Data Atualização] FROM [Motivos Pontos Franquia]
+WHERE (@Pesquisa = 'Código' AND [Código Motivo] = @BuscaRapida) OR (@Pesquisa = 'Pontos' AND [Quantidade Ponto] = @BuscaRapida)
+ORDER BY [Nome Motivo]
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
-@Busca_Rapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Motivos Pontos Franquia]
+-- unused: @Pesquisa (the only text criterion is Motivo)
+SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto], [Operador], [Data Atualização] FROM [Motivos Pontos Franquia]
+WHERE [Nome Motivo] LIKE @BuscaRapida ORDER BY [Nome Motivo]
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Inserir_Registro]
-@p1 datetime = NULL,
-@Operador varchar(255) = NULL,
-@Nome_Motivo varchar(255) = NULL,
-@Qtde_Pontos decimal(18,4) = NULL
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NomeMotivo varchar(255) = NULL,
+@QuantidadePontos decimal(18,4) = NULL
 AS
-INSERT INTO [Motivos Pontos Franquia] ([Operador], [Nome Motivo], [Qtde Pontos]) VALUES (@Operador, @Nome_Motivo, @Qtde_Pontos)
+DECLARE @CodigoMotivo int
+SELECT @CodigoMotivo = ISNULL(MAX([Código Motivo]), 0) + 1 FROM [Motivos Pontos Franquia]
+INSERT INTO [Motivos Pontos Franquia] ([Código Motivo], [Data Atualização], [Operador], [Nome Motivo], [Quantidade Ponto])
+VALUES (@CodigoMotivo, @DataAtualizacao, @Operador, @NomeMotivo, @QuantidadePontos)
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Seleciona_Registro]
-@Codigo float = NULL,
-@Maximo bit = NULL
+@CodigoMotivo int = NULL,
+@Maximo bit = 0
 AS
-SELECT * FROM [Motivos Pontos Franquia] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+-- @Maximo 1: the last motive saved
+IF @Maximo = 1
+SELECT @CodigoMotivo = MAX([Código Motivo]) FROM [Motivos Pontos Franquia]
+SELECT * FROM [Motivos Pontos Franquia] WHERE [Código Motivo] = @CodigoMotivo
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Update_Registro]
-@Código_Motivo int = NULL,
-@p2 datetime = NULL,
-@Operador varchar(255) = NULL,
-@Nome_Motivo varchar(255) = NULL,
-@Qtde_Pontos decimal(18,4) = NULL
+@CodigoMotivo int = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NomeMotivo varchar(255) = NULL,
+@QuantidadePontos decimal(18,4) = NULL
 AS
-UPDATE [Motivos Pontos Franquia] SET [Operador] = @Operador, [Nome Motivo] = @Nome_Motivo, [Qtde Pontos] = @Qtde_Pontos WHERE [Código Motivo] = @Código_Motivo
+UPDATE [Motivos Pontos Franquia] SET [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Nome Motivo] = @NomeMotivo, [Quantidade Ponto] = @QuantidadePontos
+WHERE [Código Motivo] = @CodigoMotivo
 GO
 CREATE PROCEDURE [Movimentacao_Cancela_F8]
 @MESA int = NULL,
@@ -11326,81 +11601,88 @@ INSERT INTO [NFe] ([numeroNfeOriginal], [dataNfeEmitida], [Fornecedor], [numeroN
 GO
 CREATE PROCEDURE [Observacoes_Carrega_Grade]
 AS
-SELECT * FROM [Observações]
+SELECT [Código Observação], [Observação], [Operador], [Data Atualização] FROM [Observações] ORDER BY [Observação]
 GO
 CREATE PROCEDURE [Observacoes_Carrega_Grade_Subgrupos]
-@Código_Observação int = NULL
+@CodigoObservacao int = NULL
 AS
-SELECT * FROM [Observações]
+SELECT [Subgrupo] FROM [Observações Subgrupos] WHERE [Código Observação] = @CodigoObservacao ORDER BY [Subgrupo]
 GO
 CREATE PROCEDURE [Observacoes_Carrega_Lista]
 AS
-SELECT * FROM [Observações]
+SELECT [Observação] FROM [Observações] ORDER BY [Observação]
 GO
 CREATE PROCEDURE [Observacoes_Carrega_Lista_Subgrupo]
-@SubgrupoSelect varchar(255) = NULL
+@Subgrupo varchar(100) = NULL
 AS
-SELECT * FROM [Observações]
+SELECT DISTINCT O.[Observação] FROM [Observações] O INNER JOIN [Observações Subgrupos] S ON S.[Código Observação] = O.[Código Observação]
+WHERE S.[Subgrupo] = @Subgrupo ORDER BY O.[Observação]
 GO
 CREATE PROCEDURE [Observacoes_Deleta_Subgrupo]
-@Código_Observação int = NULL,
-@p2 varchar(255) = NULL
+@CodigoObservacao int = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-DELETE FROM [Observações] WHERE [Código Observação] = @Código_Observação
+-- @Subgrupo '': every subgroup of the observation
+DELETE FROM [Observações Subgrupos] WHERE [Código Observação] = @CodigoObservacao AND (ISNULL(@Subgrupo, '') = '' OR [Subgrupo] = @Subgrupo)
 GO
 CREATE PROCEDURE [Observacoes_Delete_Registro]
-@Código_Observação int = NULL
+@CodigoObservacao int = NULL
 AS
-DELETE FROM [Observações] WHERE [Código Observação] = @Código_Observação
+DELETE FROM [Observações Subgrupos] WHERE [Código Observação] = @CodigoObservacao
+DELETE FROM [Observações] WHERE [Código Observação] = @CodigoObservacao
 GO
 CREATE PROCEDURE [Observacoes_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Observações]
+-- unused: @Pesquisa (the only numeric criterion is Código Observação)
+SELECT [Código Observação], [Observação], [Operador], [Data Atualização] FROM [Observações]
+WHERE [Código Observação] = @BuscaRapida ORDER BY [Observação]
 GO
 CREATE PROCEDURE [Observacoes_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Observações]
+SELECT [Código Observação], [Observação], [Operador], [Data Atualização] FROM [Observações]
+WHERE (@Pesquisa = 'Observação' AND [Observação] LIKE @BuscaRapida) OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida)
+ORDER BY [Observação]
 GO
 CREATE PROCEDURE [Observacoes_Inserir_Registro]
-@Código_Observação int = NULL,
-@NomeObservacao varchar(255) = NULL,
-@Operador varchar(255) = NULL
+@CodigoObservacao int = NULL,
+@Observacao varchar(255) = NULL,
+@Operador varchar(100) = NULL
 AS
-INSERT INTO [Observações] ([Código Observação], [Operador]) VALUES (@Código_Observação, @Operador)
+INSERT INTO [Observações] ([Código Observação], [Observação], [Operador], [Data Atualização]) VALUES (@CodigoObservacao, @Observacao, @Operador, GETDATE())
 GO
 CREATE PROCEDURE [Observacoes_Inserir_Subgrupo]
-@Código_Observação int = NULL,
-@Subgrupo varchar(255) = NULL
+@CodigoObservacao int = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-INSERT INTO [Observações] ([Código Observação], [Subgrupo]) VALUES (@Código_Observação, @Subgrupo)
+INSERT INTO [Observações Subgrupos] ([Código Observação], [Subgrupo]) VALUES (@CodigoObservacao, @Subgrupo)
 GO
 CREATE PROCEDURE [Observacoes_Seleciona_Registo]
-@Código int = NULL
+@CodigoObservacao int = NULL
 AS
-SELECT * FROM [Observações] WHERE (@Código IS NULL OR [Código] = @Código)
+SELECT * FROM [Observações] WHERE [Código Observação] = @CodigoObservacao
 GO
 CREATE PROCEDURE [Observacoes_Update_Registro]
-@NomeObservacao varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Código_Observação int = NULL
+@Observacao varchar(255) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@CodigoObservacao int = NULL
 AS
-UPDATE [Observações] SET [Operador] = @Operador, [Data Atualização] = @Data_Atualização WHERE [Código Observação] = @Código_Observação
+UPDATE [Observações] SET [Observação] = @Observacao, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao WHERE [Código Observação] = @CodigoObservacao
 GO
 CREATE PROCEDURE [Observacoes_Verifica_Codigo_Existente]
-@Código_Observação int = NULL
+@CodigoObservacao int = NULL
 AS
-SELECT * FROM [Observações] WHERE (@Código_Observação IS NULL OR [Código Observação] = @Código_Observação)
+SELECT [Código Observação] FROM [Observações] WHERE [Código Observação] = @CodigoObservacao
 GO
 CREATE PROCEDURE [Observacoes_Verifica_Subgrupo_Cadastrado]
-@Código_Observação int = NULL,
-@Subgrupos varchar(255) = NULL
+@CodigoObservacao int = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-SELECT * FROM [Observações] WHERE (@Código_Observação IS NULL OR [Código Observação] = @Código_Observação)
+SELECT [Subgrupo] FROM [Observações Subgrupos] WHERE [Código Observação] = @CodigoObservacao AND [Subgrupo] = @Subgrupo
 GO
 CREATE PROCEDURE [Operacao_Central_Entrega_Delete]
 @NumeroCupom decimal(18,4) = NULL,
@@ -11558,16 +11840,22 @@ AS
 SELECT * FROM [Lojas] WHERE (@LOJA IS NULL OR [Loja] = @LOJA)
 GO
 CREATE PROCEDURE [Pagamento_Seleciona_Cartoes_Credito]
-@ConsumacaoServico decimal(18,4) = NULL,
-@p2 varchar(255) = NULL
+@Loja int = NULL,
+@CodigoCartao varchar(20) = NULL
 AS
+-- @CodigoCartao '': every card of the store
 SELECT * FROM [Cartões Crédito]
+WHERE [Loja] = @Loja AND (ISNULL(@CodigoCartao, '') = '' OR [Código Cartão] = @CodigoCartao)
+ORDER BY [Nome Cartão]
 GO
 CREATE PROCEDURE [Pagamento_Seleciona_Tickets]
-@ConfigLoja decimal(18,4) = NULL,
-@Código_Ticket decimal(18,4) = NULL
+@Loja int = NULL,
+@CodigoTicket varchar(20) = NULL
 AS
-SELECT * FROM [Tickets] WHERE (@Código_Ticket IS NULL OR [Código Ticket] = @Código_Ticket)
+-- @CodigoTicket '': every ticket of the store
+SELECT * FROM [Tickets]
+WHERE [Loja] = @Loja AND (ISNULL(@CodigoTicket, '') = '' OR [Código Ticket] = @CodigoTicket)
+ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Pedido_Compra_Busca_NF]
 @NUMERO_NF int = NULL,
@@ -11917,54 +12205,65 @@ SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Plano_Contas_Carrega_Grade]
 AS
-SELECT * FROM [Plano de Contas]
+SELECT [Código Conta], [Nome Conta], [Número Plano], [Percentual Esperado], [Grupo DRE], [Plano 1], [Operador] FROM [Plano de Contas] ORDER BY [Número Plano], [Nome Conta]
 GO
 CREATE PROCEDURE [Plano_Contas_Delete_Registro]
+@CodigoConta int = NULL
 AS
-DELETE FROM [Plano de Contas]
+DELETE FROM [Plano de Contas] WHERE [Código Conta] = @CodigoConta
 GO
 CREATE PROCEDURE [Plano_Contas_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Plano de Contas]
+SELECT [Código Conta], [Nome Conta], [Número Plano], [Percentual Esperado], [Grupo DRE], [Plano 1], [Operador] FROM [Plano de Contas]
+WHERE (@Pesquisa = 'Código' AND [Código Conta] = @BuscaRapida) OR (@Pesquisa = 'Número do Plano' AND [Número Plano] = @BuscaRapida)
+ORDER BY [Número Plano], [Nome Conta]
 GO
 CREATE PROCEDURE [Plano_Contas_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Plano de Contas]
+SELECT [Código Conta], [Nome Conta], [Número Plano], [Percentual Esperado], [Grupo DRE], [Plano 1], [Operador] FROM [Plano de Contas]
+WHERE (@Pesquisa = 'Nome do Plano' AND [Nome Conta] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Grupo no DRE' AND [Grupo DRE] LIKE @BuscaRapida)
+ORDER BY [Número Plano], [Nome Conta]
 GO
 CREATE PROCEDURE [Plano_Contas_Inserir_Registro]
-@GUID varchar(255) = NULL,
-@Nome varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@p4 decimal(18,4) = NULL,
-@Esperado decimal(18,4) = NULL,
-@Grupo_DRE varchar(255) = NULL
+@GUID varchar(50) = NULL,
+@NomeConta varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@NumeroPlano int = NULL,
+@PercentualEsperado decimal(18,4) = NULL,
+@GrupoDRE varchar(100) = NULL
 AS
-INSERT INTO [Plano de Contas] ([Nome], [Operador], [Grupo DRE]) VALUES (@Nome, @Operador, @Grupo_DRE)
+DECLARE @CodigoConta int
+SELECT @CodigoConta = ISNULL(MAX([Código Conta]), 0) + 1 FROM [Plano de Contas]
+INSERT INTO [Plano de Contas] ([Código Conta], [GUID], [Nome Conta], [Operador], [Data Atualização], [Número Plano], [Percentual Esperado], [Grupo DRE])
+VALUES (@CodigoConta, @GUID, @NomeConta, @Operador, GETDATE(), @NumeroPlano, @PercentualEsperado, @GrupoDRE)
 GO
 CREATE PROCEDURE [Plano_Contas_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL
+@CodigoConta int = NULL
 AS
-SELECT * FROM [Plano de Contas]
+SELECT * FROM [Plano de Contas] WHERE [Código Conta] = @CodigoConta
 GO
 CREATE PROCEDURE [Plano_Contas_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Plano de Contas]
+SELECT * FROM [Plano de Contas] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Plano_Contas_Update_Registro]
-@Nome varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@txt1ou2 varchar(255) = NULL,
-@Código_Conta int = NULL,
-@Esperado decimal(18,4) = NULL,
-@Grupo_DRE varchar(255) = NULL
+@NomeConta varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NumeroPlano int = NULL,
+@CodigoConta int = NULL,
+@PercentualEsperado decimal(18,4) = NULL,
+@GrupoDRE varchar(100) = NULL
 AS
-UPDATE [Plano de Contas] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Grupo DRE] = @Grupo_DRE WHERE [Código Conta] = @Código_Conta
+UPDATE [Plano de Contas] SET [Nome Conta] = @NomeConta, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Número Plano] = @NumeroPlano, [Percentual Esperado] = @PercentualEsperado, [Grupo DRE] = @GrupoDRE
+WHERE [Código Conta] = @CodigoConta
 GO
 CREATE PROCEDURE [Poduto_Marketing_Delete]
 @Codigo float = NULL,
@@ -12370,54 +12669,65 @@ AS
 SELECT * FROM [ProdutoHappyHour]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('5', '6', '7') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP_ENTRADA]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('1', '2', '3') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP_ENTRADA_MERC]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT(REPLACE([Código CFOP], '.', ''), 2) IN ('11', '21', '31') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CodServicoAbrasf]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Codigo], [DESCRICAO] FROM [CodServicoAbrasf] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST]
-@p1 decimal(18,4) = NULL,
-@p2 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@CSOSN bit = 0
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @CSOSN 1: the CSOSN codes, 0: the CST codes
+SELECT [Código CST], [Nome CST] FROM [CST]
+WHERE ISNULL([CSOSN_Entrada], 0) = @CSOSN AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo)
+ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_COFINS_ENTRADA]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CST], [Nome CST] FROM [CST COFINS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_CONFIS]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CST], [Nome CST] FROM [CST COFINS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CST], [Nome CST] FROM [CST PIS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS_COFINS_NFE]
 AS
 SELECT * FROM [Produto]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS_ENTRADA]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Código CST], [Nome CST] FROM [CST PIS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Estoque_Auxiliar]
 @Produto varchar(255) = NULL,
@@ -12426,46 +12736,59 @@ AS
 SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Produtos_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Produto]
+SELECT [Código Produto], [Nome Produto], [Grupo], [Subgrupo], [Quantidade Estoque], [Preço Venda]
+FROM [Estoque] WHERE [Loja] = @Loja ORDER BY [Código Produto]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Grupos]
 @Loja int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT DISTINCT [Grupo] FROM [Grupo Subgrupo] WHERE [Loja] = @Loja AND [Grupo] IS NOT NULL ORDER BY [Grupo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_IndicadorExigibilidadeISS]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Codigo], [DESCRICAO] FROM [IndicadorExigibilidadeISS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Lojas]
-@Licenca_Multilojas_QTDE varchar(255) = NULL,
-@Loja int = NULL,
-@Operador varchar(255) = NULL
+@QuantidadeLojasLicenca int = NULL,
+@Multilojas bit = NULL,
+@CodigoOperador int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT L.[Código Loja], L.[NOME LOJA] AS [Nome Loja], L.[Cidade], L.[Estado], L.[DDD], L.[Telefone]
+FROM [Lojas] L
+WHERE (@Multilojas = 1 AND (SELECT COUNT(*) FROM [Lojas] A WHERE A.[Código Loja] < L.[Código Loja]) < @QuantidadeLojasLicenca)
+OR (ISNULL(@Multilojas, 0) = 0 AND L.[Código Loja] IN (SELECT F.[Loja] FROM [Funcionários] F WHERE F.[Código Funcionário] = @CodigoOperador))
+ORDER BY L.[Código Loja]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NaturezaOperacaoISSQN]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [Codigo], [DESCRICAO] FROM [NaturezaOperacaoISSQN] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NaturezaReceita]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [CodigoNatureza], [DESCRICAO], [CstPisCofins], [TabelaSpedContribuicoes] FROM [NaturezaReceita] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [CodigoNatureza] = @Codigo) ORDER BY [CodigoNatureza]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NCM]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0'
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list
+SELECT [NCM], [DESCRICAO] FROM [NCM] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [NCM] = @Codigo) ORDER BY [NCM]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Subgrupos]
 @Loja int = NULL,
-@p2 varchar(255) = NULL
+@Grupo varchar(100) = ''
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Grupo '': the subgroups of every group
+SELECT [Descrição] AS [Subgrupo], [Grupo], [Código] FROM [Grupo Subgrupo]
+WHERE [Loja] = @Loja AND (ISNULL(@Grupo, '') = '' OR [Grupo] = @Grupo)
+ORDER BY [Descrição]
 GO
 CREATE PROCEDURE [Produtos_Delete_Registro]
 @Código_Produto float = NULL
@@ -12860,47 +13183,53 @@ AS
 SELECT * FROM [Recebimentos]
 GO
 CREATE PROCEDURE [Regiao_Cadastro_Inserir]
-@Nome_regiao varchar(255) = NULL,
-@Desc varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL
+@NomeRegiao varchar(100) = NULL,
+@DescricaoRegiao varchar(100) = NULL,
+@Operador varchar(100) = NULL
 AS
-INSERT INTO [Regiao_Cadastro] ([Nome_regiao]) VALUES (@Nome_regiao)
+DECLARE @CodigoRegiao int
+SELECT @CodigoRegiao = ISNULL(MAX([CODIGO_REGIAO]), 0) + 1 FROM [Regiao]
+INSERT INTO [Regiao] ([CODIGO_REGIAO], [NOME_REGIAO], [DESC_REGIAO], [Operador], [DT_ATUALIZACAO]) VALUES (@CodigoRegiao, @NomeRegiao, @DescricaoRegiao, @Operador, GETDATE())
 GO
 CREATE PROCEDURE [Regiao_Cadastro_Update]
-@Codigo_Regiao int = NULL,
-@Nome_regiao varchar(255) = NULL,
-@Desc varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL
+@CodigoRegiao int = NULL,
+@NomeRegiao varchar(100) = NULL,
+@DescricaoRegiao varchar(100) = NULL,
+@Operador varchar(100) = NULL
 AS
-UPDATE [Regiao_Cadastro] SET [Nome_regiao] = @Nome_regiao WHERE [Codigo_Regiao] = @Codigo_Regiao
+UPDATE [Regiao] SET [NOME_REGIAO] = @NomeRegiao, [DESC_REGIAO] = @DescricaoRegiao, [Operador] = @Operador, [DT_ATUALIZACAO] = GETDATE() WHERE [CODIGO_REGIAO] = @CodigoRegiao
 GO
 CREATE PROCEDURE [Regiao_Carrega_Grade]
 AS
-SELECT * FROM [Regiao]
+SELECT [CODIGO_REGIAO], [NOME_REGIAO], [DESC_REGIAO], [Operador], [DT_ATUALIZACAO] FROM [Regiao] ORDER BY [NOME_REGIAO]
 GO
 CREATE PROCEDURE [Regiao_Deleta_Registro]
-@CODIGO_REGIAO int = NULL
+@CodigoRegiao int = NULL
 AS
-DELETE FROM [Regiao] WHERE [CODIGO_REGIAO] = @CODIGO_REGIAO
+DELETE FROM [Regiao] WHERE [CODIGO_REGIAO] = @CodigoRegiao
 GO
 CREATE PROCEDURE [Regiao_Filtra_Grade]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Regiao]
+SELECT [CODIGO_REGIAO], [NOME_REGIAO], [DESC_REGIAO], [Operador], [DT_ATUALIZACAO] FROM [Regiao]
+WHERE (@Pesquisa = 'Nome Região' AND [NOME_REGIAO] LIKE @BuscaRapida) OR (@Pesquisa = 'Descrição Região' AND [DESC_REGIAO] LIKE @BuscaRapida)
+ORDER BY [NOME_REGIAO]
 GO
 CREATE PROCEDURE [Regiao_Seleciona_Clientes]
+@CodigoRegiao int = NULL
 AS
-SELECT * FROM [Regiao]
+SELECT [Código Cliente], [Nome Cliente] FROM [Clientes] WHERE [Codigo_Regiao] = @CodigoRegiao
 GO
 CREATE PROCEDURE [Regiao_Seleciona_NOME]
+@NomeRegiao varchar(100) = NULL
 AS
-SELECT * FROM [Regiao]
+SELECT * FROM [Regiao] WHERE [NOME_REGIAO] = @NomeRegiao
 GO
 CREATE PROCEDURE [Regiao_Seleciona_Registro]
-@CODIGO_REGIAO int = NULL
+@CodigoRegiao int = NULL
 AS
-SELECT * FROM [Regiao] WHERE (@CODIGO_REGIAO IS NULL OR [CODIGO_REGIAO] = @CODIGO_REGIAO)
+SELECT * FROM [Regiao] WHERE [CODIGO_REGIAO] = @CodigoRegiao
 GO
 CREATE PROCEDURE [Relacionamento_Financeiro_Delete]
 @Codigo_Conta_Financeira int = NULL,
@@ -13166,65 +13495,83 @@ AS
 SELECT * FROM [Ticket 1a1 ECF] WHERE (@Nº_Ticket IS NULL OR [Nº Ticket] = @Nº_Ticket)
 GO
 CREATE PROCEDURE [Tickets_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets]
+SELECT [Código Ticket], [Nome Ticket], [No Dias], [Desconto], [Dia da Semana], [Taxa Bancária]
+FROM [Tickets] WHERE [Loja] = @Loja ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Tickets_Delete_Registro]
-@Código_Ticket decimal(18,4) = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@CodigoTicket decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Tickets] WHERE [Código Ticket] = @Código_Ticket
+DELETE FROM [Tickets] WHERE [Código Ticket] = @CodigoTicket AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Tickets_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets]
+SELECT [Código Ticket], [Nome Ticket], [No Dias], [Desconto], [Dia da Semana], [Taxa Bancária]
+FROM [Tickets]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Código Ticket' AND [Código Ticket] = @BuscaRapida)
+  OR (@Pesquisa = 'No de Dias' AND [No Dias] = @BuscaRapida)
+  OR (@Pesquisa = 'Desconto' AND [Desconto] = @BuscaRapida))
+ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Tickets_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets]
+SELECT [Código Ticket], [Nome Ticket], [No Dias], [Desconto], [Dia da Semana], [Taxa Bancária]
+FROM [Tickets]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Nome Ticket' AND [Nome Ticket] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Dia da Semana p/ Depósito' AND [Dia da Semana] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida))
+ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Tickets_Inserir_Registro]
-@Nome_Ticket varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@NDias decimal(18,4) = NULL,
-@DescontoOperadora decimal(18,4) = NULL,
-@Dia_da_Semana int = NULL,
-@Taxa_Bancária decimal(18,4) = NULL,
-@ConfigLoja decimal(18,4) = NULL,
-@GUID varchar(255) = NULL
+@NomeTicket varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@NumeroDias int = NULL,
+@Desconto decimal(18,4) = NULL,
+@DiaSemanaDeposito varchar(20) = NULL,
+@TaxaBancaria decimal(18,4) = NULL,
+@Loja int = NULL,
+@GUID varchar(50) = NULL
 AS
-INSERT INTO [Tickets] ([Nome Ticket], [Operador], [Dia da Semana], [Taxa Bancária]) VALUES (@Nome_Ticket, @Operador, @Dia_da_Semana, @Taxa_Bancária)
+DECLARE @CodigoTicket decimal(18,4)
+SELECT @CodigoTicket = ISNULL(MAX([Código Ticket]), 0) + 1 FROM [Tickets] WHERE [Loja] = @Loja
+INSERT INTO [Tickets] ([Código Ticket], [Nome Ticket], [Operador], [Data Atualização], [No Dias], [Desconto], [Dia da Semana], [Taxa Bancária], [Loja], [GUID])
+VALUES (@CodigoTicket, @NomeTicket, @Operador, GETDATE(), @NumeroDias, @Desconto, @DiaSemanaDeposito, @TaxaBancaria, @Loja, @GUID)
 GO
 CREATE PROCEDURE [Tickets_Seleciona_Registro]
-@Codigo float = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@CodigoTicket decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [Tickets] WHERE [Código Ticket] = @CodigoTicket AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Tickets_Seleciona_Registro_GUID]
-@Codigo float = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@GUID varchar(50) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [Tickets] WHERE [GUID] = @GUID AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Tickets_Update_Registro]
-@Nome_Ticket varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@NDias decimal(18,4) = NULL,
-@DescontoOperadora decimal(18,4) = NULL,
-@Dia_da_Semana int = NULL,
-@Taxa_Bancária decimal(18,4) = NULL,
-@Código_Ticket decimal(18,4) = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@NomeTicket varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NumeroDias int = NULL,
+@Desconto decimal(18,4) = NULL,
+@DiaSemanaDeposito varchar(20) = NULL,
+@TaxaBancaria decimal(18,4) = NULL,
+@CodigoTicket decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-UPDATE [Tickets] SET [Nome Ticket] = @Nome_Ticket, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Dia da Semana] = @Dia_da_Semana, [Taxa Bancária] = @Taxa_Bancária WHERE [Código Ticket] = @Código_Ticket
+UPDATE [Tickets] SET [Nome Ticket] = @NomeTicket, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [No Dias] = @NumeroDias, [Desconto] = @Desconto, [Dia da Semana] = @DiaSemanaDeposito, [Taxa Bancária] = @TaxaBancaria
+WHERE [Código Ticket] = @CodigoTicket AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [TimesFutebol_CarregaGrade]
 @p1 varchar(255) = NULL,
@@ -13383,38 +13730,44 @@ AS
 INSERT INTO [Transferencia Estoques] ([Código Produto], [Quantidade], [Preço], [Valor], [Operador], [Loja], [Código Transferencia], [Código Estoque Origem], [Código Estoque Destino], [Perdas], [Transferência], [Almoxarifado], [Processamento], [Loja Destino], [Transferência Loja], [Almoxarifado Composto], [Parte Composto]) VALUES (@Código_Produto, @Quantidade, @Preço, @Valor, @Operador, @Loja, @Código_Transferencia, @Código_Estoque_Origem, @Código_Estoque_Destino, @Perdas, @Transferência, @Almoxarifado, @Processamento, @Loja_Destino, @Transferência_Loja, @Almoxarifado_Composto, @Parte_Composto)
 GO
 CREATE PROCEDURE [Unidades_Carrega]
-@p1 decimal(18,4) = NULL
+@Codigo int = 0
 AS
-SELECT * FROM [Unidades]
+-- @Codigo 0: every unit
+SELECT [id], [unidade], [descricao] FROM [Unidades] WHERE ISNULL(@Codigo, 0) = 0 OR [id] = @Codigo ORDER BY [unidade]
 GO
 CREATE PROCEDURE [Unidades_Delete]
+@Codigo int = NULL
 AS
-DELETE FROM [Unidades]
+DELETE FROM [Unidades] WHERE [id] = @Codigo
 GO
 CREATE PROCEDURE [Unidades_Filtra]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Unidades]
+SELECT [id], [unidade], [descricao] FROM [Unidades]
+WHERE (@Pesquisa = 'Sigla' AND [unidade] LIKE @BuscaRapida) OR (@Pesquisa = 'Descrição' AND [descricao] LIKE @BuscaRapida)
+ORDER BY [unidade]
 GO
 CREATE PROCEDURE [Unidades_Inserir]
-@unidade varchar(255) = NULL,
-@descritivo varchar(255) = NULL
+@Unidade varchar(100) = NULL,
+@Descricao varchar(255) = NULL
 AS
-INSERT INTO [Unidades] ([unidade]) VALUES (@unidade)
+INSERT INTO [Unidades] ([unidade], [descricao]) VALUES (@Unidade, @Descricao)
 GO
 CREATE PROCEDURE [Unidades_Repetido]
+@Unidade varchar(100) = NULL
 AS
-SELECT * FROM [Unidades]
+SELECT [unidade] FROM [Unidades] WHERE [unidade] = @Unidade
 GO
 CREATE PROCEDURE [Unidades_Seleciona]
-@codigo decimal(18,4) = NULL
+@Codigo int = NULL
 AS
-SELECT * FROM [Unidades]
+SELECT [id], [unidade], [descricao] FROM [Unidades] WHERE [id] = @Codigo
 GO
 CREATE PROCEDURE [Unidades_Usando]
+@Unidade varchar(100) = NULL
 AS
-SELECT * FROM [Unidades]
+SELECT COUNT(*) AS [QTDEREG] FROM [Estoque] WHERE [Unidade] = @Unidade OR [Unidade Compra] = @Unidade
 GO
 CREATE PROCEDURE [Vendas_Calcula_Desconto]
 AS
@@ -13967,6 +14320,8 @@ INSERT INTO [Funcionarios Cadastro Telas] ([TELA], [MODULO]) VALUES
 ('VENDAS PRODUTOS GRUPO SUBGRUPO FORNECEDORES', 'RETAGUARDA'),
 ('VISUALIZA CAIXAS', 'RETAGUARDA'),
 ('VISUALIZA COMISSÕES', 'RETAGUARDA'),
+('VISUALIZA CUPONS DE CAIXAS FECHADOS', 'RETAGUARDA'),
+('VISUALIZA CUPONS RECEBIDOS', 'RETAGUARDA'),
 ('VISUALIZA PEDIDOS DE ENTREGA', 'RETAGUARDA'),
 ('VISUALIZA PRODUTOS VENDIDOS', 'RETAGUARDA'),
 ('VISUALIZA PRODUTOS VENDIDOS POR HORA', 'RETAGUARDA'),
@@ -13975,4 +14330,7 @@ INSERT INTO [Funcionarios Cadastro Telas] ([TELA], [MODULO]) VALUES
 ('VISUALIZA RESUMO DE MOVIMENTO', 'RETAGUARDA')
 GO
 INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Tela], [Modulo], [Loja], [Incluir], [Gravar], [Excluir], [Visualizar]) SELECT 1, [TELA], [MODULO], 1, 1, 1, 1, 1 FROM [Funcionarios Cadastro Telas]
+GO
+-- the stores operator 1 works in (the client register lists the clients of these stores)
+INSERT INTO [loja_usuario] ([usuario], [Loja]) VALUES (1, 1)
 GO
