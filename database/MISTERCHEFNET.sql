@@ -774,6 +774,10 @@ CREATE TABLE [Coletores] (
 [Data] datetime NULL,
 [Setor] varchar(100) NULL,
 [X64] bit NULL DEFAULT 0,
+[Pocket] bit NULL DEFAULT 0,
+[Hora] varchar(100) NULL,
+[Nome Garçom] varchar(100) NULL,
+[GUID] varchar(100) NULL,
 [Mesa Agrupada] varchar(100) NULL,
 [Cobrar Serviço] bit NULL DEFAULT 0,
 [Contador Inteiros] int NULL,
@@ -4150,7 +4154,7 @@ CREATE TABLE [Movimentação] (
 [Composição] varchar(100) NULL,
 [Setor] varchar(100) NULL,
 [Controle] int NULL,
-[Troco] decimal(18,4) NULL,
+[Troco] varchar(100) NULL,
 [Baixa de Estoque] bit NULL DEFAULT 0,
 [ECF] varchar(100) NULL,
 [AdicionalMinimol] decimal(18,4) NULL,
@@ -7053,18 +7057,19 @@ CREATE PROCEDURE [Coletores_Insert]
 @p8 bit = NULL,
 @p9 bit = NULL
 AS
-INSERT INTO [Coletores] ([Coletor]) VALUES (@Coletor)
+INSERT INTO [Coletores] ([Coletor], [Código Garçom], [Hora], [Nome Garçom], [Setor], [GUID], [Data], [Pocket], [X64]) VALUES (@Crt, @txt, @ToLongTimeString, @Coletor, @Loja, @GUID, @ToShortDateString, @p8, @p9)
 GO
 CREATE PROCEDURE [Coletores_Select]
 @numeroCNPJ decimal(18,4) = NULL,
 @p2 varchar(255) = NULL
 AS
-SELECT * FROM [Coletores]
+SELECT * FROM [Coletores] WHERE [Coletor] = @numeroCNPJ
 GO
 CREATE PROCEDURE [Coletores_Total]
-@Pocket bit = NULL
+@Pocket bit = NULL,
+@X64 bit = NULL
 AS
-SELECT * FROM [Coletores]
+SELECT COUNT(*) AS [Contador] FROM [Coletores] WHERE ([Pocket] = 1 AND @Pocket = 1) OR ([X64] = 1 AND @X64 = 1)
 GO
 CREATE PROCEDURE [ComboProduto_Carrega_Grade]
 AS
@@ -9926,7 +9931,7 @@ CREATE PROCEDURE [Funcionario_Seleciona_Nome]
 @Codigo float = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Funcionários] WHERE (@Codigo IS NULL OR [Código Funcionário] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Funcionarios_Carrega_Grade]
 AS
@@ -11197,7 +11202,7 @@ CREATE PROCEDURE [Movimentacao_Cancela_F8]
 @Terminal int = NULL,
 @p3 bit = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
+DELETE FROM [Movimentação] WHERE ([MESA] = @MESA OR @MESA = 0) AND [Terminal] = @Terminal AND ([Encerrado] = 0 OR [Encerrado] IS NULL)
 GO
 CREATE PROCEDURE [Movimentacao_Desencerra_Pedido]
 @p1 decimal(18,4) = NULL,
@@ -11217,8 +11222,9 @@ AS
 SELECT * FROM [Movimentação]
 GO
 CREATE PROCEDURE [Movimentacao_Seleciona_Maximo_Contador_Inteiros]
+@Mesa int = NULL
 AS
-SELECT * FROM [Movimentação]
+SELECT ISNULL(MAX([Contador Inteiros]), 0) AS [Contador] FROM [Movimentação] WHERE [MESA] = @Mesa
 GO
 CREATE PROCEDURE [Movimentacao_Tem_Movimento]
 @p1 decimal(18,4) = NULL
@@ -11229,7 +11235,7 @@ CREATE PROCEDURE [MovimentaçãoEncerraPedido]
 @Mesa_1 int = NULL,
 @Terminal_2 int = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@Mesa_1 IS NULL OR [MESA] = @Mesa_1)
+UPDATE [Movimentação] SET [Encerrado] = 1 WHERE [MESA] = @Mesa_1 AND [Terminal] = @Terminal_2 AND ([Encerrado] = 0 OR [Encerrado] IS NULL)
 GO
 CREATE PROCEDURE [MovimentaçãoEntregarMesa]
 @MESA int = NULL,
@@ -12314,14 +12320,14 @@ CREATE PROCEDURE [Produto_Seleciona_Dados]
 @arzCodigo decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Estoque] WHERE [Código Produto] = @arzCodigo AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Produto_Seleciona_Dados_Venda]
 @Codigo_Produto_1 float = NULL,
 @Loja_2 int = NULL,
 @IncluirAdicional varchar(255) = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Codigo_Produto_1 IS NULL OR [Código Produto] = @Codigo_Produto_1) AND (@Loja_2 IS NULL OR [Loja] = @Loja_2)
+SELECT * FROM [Estoque] WHERE (@Codigo_Produto_1 IS NULL OR [Código Produto] = @Codigo_Produto_1) AND (@Loja_2 IS NULL OR [Loja] = @Loja_2)
 GO
 CREATE PROCEDURE [Produto_Seleciona_Observacao]
 @mEsa decimal(18,4) = NULL,
@@ -13497,7 +13503,7 @@ CREATE PROCEDURE [Vendas_Geral_Inserir_Produto]
 @Serie_Fiscal_32 varchar(255) = NULL,
 @Código_Cliente_33 int = NULL,
 @Controle_34 int = NULL,
-@Troco_35 decimal(18,4) = NULL,
+@Troco_35 varchar(255) = NULL,
 @Valor_Desconto_36 decimal(18,4) = NULL,
 @Retirada_Balcão_37 bit = NULL,
 @Horario_Previsto_38 datetime = NULL,

@@ -1,0 +1,116 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.Serialization
+Imports ClassesMisterChefNet
+Imports Xunit
+
+''' <summary>
+''' The RF hub host (FrmPrincipal, FuncoesComandas, Funcoesx64): requests the hub stand-in
+''' (stubs/native riocom.c) reads from RioCom.txt in the working folder take their path through
+''' the program's polling (LeituraTerminais), and what it sends back to the terminals is in
+''' RioCom.log. The module is set up as Load and a passed licence check leave it (Licenca_RF).
+''' </summary>
+Public Class TerminaisTests
+    Private Const Terminal As Integer = 5
+    Private Const Mesa As Integer = 9241
+    Private Const Produto As Integer = 9101
+
+    Public Sub New()
+        Ambiente.Prepara()
+        Directory.CreateDirectory(Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas/Setores"))
+        File.WriteAllText(Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas/Setores/Setor1.ini"), "")
+    End Sub
+
+    Private Shared ReadOnly Property Modulo As Type
+        Get
+            Return Assembly.Load("X64").GetType("X64.FuncoesComandas")
+        End Get
+    End Property
+
+    Private Shared Function Campo(ByVal nome As String) As FieldInfo
+        Return Modulo.GetField(nome, BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
+    End Function
+
+    Private Shared Function Chama(ByVal nome As String, ParamArray argumentos As Object()) As Object
+        Return Modulo.GetMethod(nome, BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(Nothing, argumentos)
+    End Function
+
+    ' what Load (PageLoad) leaves: settings, the hub started on the port RF.ini names, the list
+    ' of orders; the licence check passed with Licenca_RF terminals
+    Private Shared Function Inicia() As ClasseFuncoesGerais
+        Dim comCls = CType(Campo("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
+        Assert.True(comCls.ConfiguracaoMrCHEF(False, False))
+        Campo("Licenca_RF").SetValue(Nothing, 5)
+        Campo("ConfigModeloTerminal").SetValue(Nothing, "X64")
+        comCls.FrmVenda = "MESA"
+        comCls.ConfigTipo = "Mesa"
+        Campo("ConfigCanaisInicial").SetValue(Nothing, 1L)
+        Campo("ConfigCanaisFinal").SetValue(Nothing, 5L)
+        Assert.True(CBool(Chama("IniciaTerminais", CShort(1), 30000L)))
+        Dim lista As New DataSet
+        lista.Tables.Add()
+        For Each coluna In {"Coletor", "Mesa", "Itens", "Msg"}
+            lista.Tables(0).Columns.Add(coluna, GetType(Decimal))
+        Next
+        Campo("DataSET_Comandas").SetValue(Nothing, lista)
+        Return comCls
+    End Function
+
+    ' one pass of the timer for each request in the hub's queue
+    Private Shared Function Terminal_(ByVal ParamArray pedidos As String()) As String
+        Dim log = Path.Combine(Ambiente.Pasta, "RioCom.log")
+        File.Delete(log)
+        File.WriteAllLines(Path.Combine(Ambiente.Pasta, "RioCom.txt"), pedidos)
+        Dim mensagens = Ambiente.FechandoMensagens(Sub()
+                                                       For Each pedido In pedidos
+                                                           Chama("LeituraTerminais")
+                                                       Next
+                                                   End Sub)
+        Assert.True(mensagens.Count = 0, String.Join(vbLf, mensagens))
+        Assert.Equal("", File.ReadAllText(Path.Combine(Ambiente.Pasta, "RioCom.txt")).Trim())
+        Return File.ReadAllText(log)
+    End Function
+
+    ' the licence check: a licence record that is not this machine's is refused
+    <Fact>
+    Public Sub LicencaDeOutraMaquinaRecusada()
+        Dim aceita As Boolean = True
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() aceita = CBool(Chama("AtribuiLicencas", New String(" "c, 2000))))
+        Assert.False(aceita)
+        Assert.Contains(mensagens, Function(m) m.Contains("chave de segurança 1"))
+    End Sub
+
+    ' J-028-2, J-028-3 (the issue's check): a waiter signs in on a terminal, then an order for a
+    ' table lands in [Movimentação]
+    <Fact>
+    Public Sub PedidoDoTerminalGravaMovimentacao()
+        Dim comCls = Inicia()
+        comCls.ComPrint = False
+        Dim cripto As New ClasseSegurancaInterna
+        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & cripto.CriptografaMisterChef("4660", True) & "' WHERE [Código Funcionário] = 1")
+        Ambiente.Consulta("DELETE FROM [Coletores] WHERE [Coletor] = '" & Terminal & "'")
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+                          "VALUES (" & Produto & ", 'CHOPP RF', 9.5, 1, 0, 'F', 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+        Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'LANÇAMENTO'")
+        Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Incluir], [Visualizar]) VALUES (1, 1, 'PDV', 'LANÇAMENTO', 1, 1)")
+        Try
+            Dim log = Terminal_("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2")
+            Assert.True(log.Contains("Habilitado"), log)
+            Dim itens = Ambiente.Consulta("SELECT [Código Produto], [Quantidade], [Encerrado], [Garçom] FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Assert.True(itens.Rows.Count = 1, log)
+            Assert.Equal(Produto, CInt(itens.Rows(0)(0)))
+            Assert.Equal(2D, CDec(itens.Rows(0)(1)))
+            ' sent: closed for the waiter signed in on the terminal
+            Assert.True(CBool(itens.Rows(0)(2)))
+            Assert.Equal(1, CInt(itens.Rows(0)(3)))
+            Assert.True(log.Contains("Pedido enviado"), log)
+        Finally
+            Ambiente.Consulta("DELETE FROM [Coletores] WHERE [Coletor] = '" & Terminal & "'")
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+            Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'LANÇAMENTO'")
+        End Try
+    End Sub
+End Class
