@@ -4,7 +4,6 @@ Imports RalreTix.Models
 Imports ClassesMisterChefNet.BancoDados.Util
 Imports ClassesMisterChefNet.BancoDados.Util.DBUtil
 Imports ClassesMisterChefNet
-Imports ClassesMisterChefNet.ClasseFuncoesGerais
 Imports ClassesMisterChefNet.Configuracoes
 Imports Util
 Imports Util.Conversoes.Converters
@@ -522,7 +521,7 @@ Public Class FRM_Principal
                             If Not IsDBNull(dsP.Tables(0).Rows(C3)("Valor")) Then ValorPagto = dsP.Tables(0).Rows(C3)("Valor") '' Valor da Forma de Pagamento
                             If Not IsDBNull(dsP.Tables(0).Rows(C3)("Codigo")) Then CodigoPagto = dsP.Tables(0).Rows(C3)("Codigo") '' Código da Forma de Pagamento
 
-                            If Not ComCLS.EntregaInsertPagamento(ConexaoRaizInver, itemCupomNumeroLocal, FormaPagto, ValorPagto, CodigoPagto, AtualizacaoInvert) Then
+                            If Not ComCLS.EntregaInsertPagamento(ConexaoRaizInver, itemCupomNumeroLocal, FormaPagto, ValorPagto, CodigoPagto, AtualizacaoInvert, False, False) Then
                                 Return False
                             End If
 
@@ -1483,7 +1482,7 @@ MesmoCliente:
                     Dim vGuid = ComCLS.GetGuidVenda(C_dblCampo(NumeroMesa))
                     ComCLS.VerificaOfertaFidelidade(vGuid, retCombo.Resumo.ValorCombos)
 
-                    If Not ComCLS.NumeroContaInsert(Config.ConexaoDados, NumeroMesa, "0", ValorDesconto, False, , "0", TextoPagamento(itemDataPrevista), CupomClienteUnificadoFlag, False, "Rot: 2", "C:\ms\misterchefnet\misterchefnet.ini", OperadorDesconto, MotivoDesconto, iemOperador, itemCliente, _
+                    If Not ComCLS.NumeroContaInsert(Config.ConexaoDados, NumeroMesa, "0", ValorDesconto, False, "", "0", TextoPagamento(itemDataPrevista), CupomClienteUnificadoFlag, False, "Rot: 2", "C:\ms\misterchefnet\misterchefnet.ini", OperadorDesconto, MotivoDesconto, iemOperador, itemCliente, _
                                                  "ENTREGA FECHADA", itemTaxa, Config.TerminalNumero, , Config.ConfigEstado, , Config.Config_Conta_Imprime_Cupom_Senha_Expandido, CupomNumero, itemNomeCliente, itemLogradouro, itemBairro, itemTelefone, itemEntregaObserver, _
                                                  itemRetirada, itemNovoPedido, False, ValidadorDesconto, itemNumeroLogradouro, , , , , , retCombo.Resumo.ValorCombos, , ComCLS.DescontoTrocaFidelidade) Then
 
@@ -1515,7 +1514,7 @@ MesmoCliente:
                     ' The client ticket is printed here only when an existing account is updated.
                     ' In the insert branch the same flag is passed to NumeroContaInsert instead.
                     If CupomClienteUnificadoFlag Then
-                        If Not ComCLS.ContaNumeroImprime(Config.ConexaoDados, NumeroMesa, ComCLS.FrmVenda, "ENTREGAS", "C:\ms\misterchefnet\misterchefnet.ini", "Rot: 2", 0, TextoPagamento(itemDataPrevista), iemOperador, itemTaxa, Config.TerminalNumero, , Config.ConfigEstado, , _
+                        If Not ComCLS.ContaNumeroImprime(Config.ConexaoDados, NumeroMesa, ComCLS.FrmVenda, "ENTREGAS", "C:\ms\misterchefnet\misterchefnet.ini", "Rot: 2", 0, TextoPagamento(itemDataPrevista), iemOperador, itemTaxa, Config.TerminalNumero, "", Config.ConfigEstado, False, _
                                                          Config.Config_Conta_Imprime_Cupom_Senha_Expandido, itemNomeCliente, itemLogradouro, itemBairro, itemTelefone, itemEntregaObserver, itemRetirada, itemNovoPedido, , , itemNumeroLogradouro, , , , , , True, False, False) Then
                             Return False
                         End If
@@ -1609,7 +1608,7 @@ MesmoCliente:
 
 
                 'Apagando pagamentos
-                If Not ComCLS.EntregaDeletePagamento(Config.ConexaoDados, ComCLS.CupomEntrega) Then
+                If Not ComCLS.EntregaDeletePagamento(Config.ConexaoDados, ComCLS.CupomEntrega, False) Then
                     Return False
                 End If
 
@@ -1626,7 +1625,7 @@ MesmoCliente:
                         If Not IsDBNull(dsP.Tables(0).Rows(C3)("Valor")) Then ValorPagto = dsP.Tables(0).Rows(C3)("Valor") '' Valor da Forma de Pagamento
                         If Not IsDBNull(dsP.Tables(0).Rows(C3)("Codigo")) Then CodigoPagto = dsP.Tables(0).Rows(C3)("Codigo") '' Código da Forma de Pagamento
 
-                        If Not ComCLS.EntregaInsertPagamento(Config.ConexaoDados, ComCLS.CupomEntrega, FormaPagto, ValorPagto, CodigoPagto) Then
+                        If Not ComCLS.EntregaInsertPagamento(Config.ConexaoDados, ComCLS.CupomEntrega, FormaPagto, ValorPagto, CodigoPagto, False, False, False) Then
                             Return False
                         End If
 
@@ -1724,7 +1723,7 @@ MesmoCliente:
                 End If
 
                 If ComCLS.CupomEntrega <> "" Then
-                    ComCLS.EntregaDeletePagamento(Config.ConexaoDados, ComCLS.CupomEntrega)
+                    ComCLS.EntregaDeletePagamento(Config.ConexaoDados, ComCLS.CupomEntrega, False)
                 End If
 
             End If
@@ -2400,7 +2399,7 @@ Proximo:
                             Return False
                         End If
 
-                        If ComCLS.OperacaoCEDelete(Config.ConexaoDados, CupomLocalNumero, ConfigLoja, dsO.Tables(0).Rows(C1)("Saida de Motoqueiro"), dsO.Tables(0).Rows(C1)("Cancelamento de Saida de Motoqueiro"), dsO.Tables(0).Rows(C1)("Cancelamento de Retirada Balcao")) Then
+                        If ComCLS.OperacaoCEDelete(Config.ConexaoDados, CupomLocalNumero, ConfigLoja, dsO.Tables(0).Rows(C1)("Saida de Motoqueiro"), dsO.Tables(0).Rows(C1)("Cancelamento de Saida de Motoqueiro"), dsO.Tables(0).Rows(C1)("Cancelamento de Retirada Balcao"), False, False, False, False, False, False) Then
                             FrmNullo()
                             FrmClear()
                         Else
@@ -2650,7 +2649,7 @@ Proximo:
 
 GravaLivre:
                     ''NAO GRAVAR NAS LOJAS
-                    If ComCLS.OperacaoCEDelete("", CupomNumero, ConfigLoja, , , , True, dsF.Tables(0).Rows(C1)("Bloqueio do Pedido"), , , , dsF.Tables(0).Rows(C1)("Desbloqueio do Pedido")) Then
+                    If ComCLS.OperacaoCEDelete("", CupomNumero, ConfigLoja, False, False, False, True, dsF.Tables(0).Rows(C1)("Bloqueio do Pedido"), False, False, False, dsF.Tables(0).Rows(C1)("Desbloqueio do Pedido")) Then
                         FrmNullo()
                         FrmClear()
                     Else
