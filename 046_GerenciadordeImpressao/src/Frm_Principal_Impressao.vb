@@ -589,6 +589,9 @@ TentaNov:
         Dim objWMIService As ManagementPath
         Dim objMethodClass As ManagementClass
         Dim objParameter, objRet As ManagementBaseObject
+        ' Windows answers a share it cannot create with a return code, which is not read; where WMI
+        ' itself fails (Mono has none) the failure is logged and the spooler starts all the same
+        Try
 
         objWMIService = New ManagementPath("Win32_Share")
 
@@ -613,6 +616,9 @@ TentaNov:
 
         objWMIService = Nothing
 
+        Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, Me, ex.ToString, False)
+        End Try
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click

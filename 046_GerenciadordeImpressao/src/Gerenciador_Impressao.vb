@@ -1,5 +1,5 @@
 Imports System.Data.SqlClient
-Imports System.Text.ASCIIEncoding
+Imports System.Text
 Imports System.Management
 Imports ElroTor
 Imports ElroTor.XML.Venda

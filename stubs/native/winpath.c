@@ -113,3 +113,16 @@ int utimensat(int d, const char *p, const struct timespec t[2], int f) { char b[
 ssize_t readlink(const char *p, char *buf, size_t n) { char b[4096]; MAP(p, b); REAL(ssize_t, readlink, const char *, char *, size_t); return real(p_m, buf, n); }
 /* FileSystemWatcher: Mono watches a folder through inotify with the path as the code gives it */
 int inotify_add_watch(int fd, const char *p, unsigned int m) { char b[4096]; MAP(p, b); REAL(int, inotify_add_watch, int, const char *, unsigned int); return real(fd, p_m, m); }
+/* The computer's name as the programs see it (Environment.MachineName, which Mono reads here):
+   Windows gives its NetBIOS name in capitals, which the suite compares with names it keeps
+   upper-cased (spool destinations, terminals). Other callers (the X library's authority lookup)
+   get the name as it is. */
+int gethostname(char *nome, size_t n)
+{
+    REAL(int, gethostname, char *, size_t);
+    int r = real(nome, n);
+    Dl_info chamador;
+    if (r == 0 && dladdr(__builtin_return_address(0), &chamador) && chamador.dli_fname && strstr(chamador.dli_fname, "mono"))
+        for (size_t i = 0; i < n && nome[i]; i++) if (nome[i] >= 'a' && nome[i] <= 'z') nome[i] -= 'a' - 'A';
+    return r;
+}
