@@ -22,7 +22,7 @@ Partial Public Class Frm_Teste
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If DeclaracoesECF.UsarECF.ChecaCOOECF(Me.cbModelo.Text) Then
+        If DeclaracoesECF.UsarECF.ChecaCOOECF(Me.cbModelo.Text, False) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             ' Errors are wrapped in marker characters so they stand apart from normal returns in
@@ -34,7 +34,7 @@ Partial Public Class Frm_Teste
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If DeclaracoesECF.UsarECF.ChecaSerieECF(Me.cbModelo.Text, "", False) Then
+        If DeclaracoesECF.UsarECF.CapturaSerieECF(Me.cbModelo.Text, False) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -125,7 +125,7 @@ Partial Public Class Frm_Teste
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        If DeclaracoesECF.UsarECF.AbreCupomECF(Me.cbModelo.Text, "", "MG", "", False) Then
+        If DeclaracoesECF.UsarECF.CupomAbreECF(Me.cbModelo.Text, "", "MG", "", False, "", "", "", FTPFlexivel.ComCLS.comTempECF) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -154,7 +154,7 @@ Partial Public Class Frm_Teste
     End Sub
 
     Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
-        If DeclaracoesECF.UsarECF.ChecaDataECF(Me.cbModelo.Text) Then
+        If DeclaracoesECF.UsarECF.dataCompara(Me.cbModelo.Text) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -164,7 +164,7 @@ Partial Public Class Frm_Teste
     End Sub
 
     Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
-        If DeclaracoesECF.UsarECF.ChecaLigadoECF(Me.cbModelo.Text) Then
+        If DeclaracoesECF.UsarECF.ValidaLigadoECF(Me.cbModelo.Text) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -174,7 +174,7 @@ Partial Public Class Frm_Teste
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' Quantity and price are text with a comma decimal, "02,250" and "1,50".
-        If DeclaracoesECF.UsarECF.PreparaItemECF(Me.cbModelo.Text, "", "1", "1", "Teste Produto", "02,250", "1,50", "0", "", "MG", True, False, False, False) Then
+        If DeclaracoesECF.UsarECF.PreparaItemECF(Me.cbModelo.Text, "", "1", "1", "02,250", "1,50", "0", "", "MG", Config.Config_Perifericos_Serie_ECF, True, False, False, False, "", "", FTPFlexivel.ComCLS.comTempECF, Config.ConexaoDados, Config.Config_Perifericos_Numero_ECF, Config.Config_Data_Movimento_ECF, Config.CaixaNumero, Config.ConexaoDadosLocal, "", "", "1") Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -184,7 +184,7 @@ Partial Public Class Frm_Teste
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        If DeclaracoesECF.UsarECF.TotalizaECF(Me.cbModelo.Text, "", "0,00", True, "1", "", "SP", "", "1", False, False, False) Then
+        If DeclaracoesECF.UsarECF.TotalizaECF("", Me.cbModelo.Text, "", "0,00", True, "1", "", "SP", "", "1", False, False, False, False, "", "", FTPFlexivel.ComCLS.comTempECF, Config.ConexaoDados, Config.Config_Perifericos_Numero_ECF, Config.Config_Data_Movimento_ECF, Config.CaixaNumero, Config.ConexaoDadosLocal, "", "", "1") Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -204,7 +204,7 @@ Partial Public Class Frm_Teste
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        If DeclaracoesECF.UsarECF.FechaCupomECF(Me.cbModelo.Text, "SELLERIO.NET O MELHOR SOFTWARE DO MERCADO !!") Then
+        If DeclaracoesECF.UsarECF.FechaCupomECF(Me.cbModelo.Text, "SELLERIO.NET O MELHOR SOFTWARE DO MERCADO !!", Config.ConfigEstado, False) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -234,13 +234,13 @@ Partial Public Class Frm_Teste
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
             Beep()
         End If
-        If DeclaracoesECF.UsarECF.ChecaDataECF(Me.cbModelo.Text) Then
+        If DeclaracoesECF.UsarECF.dataCompara(Me.cbModelo.Text) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
             Beep()
         End If
-        If DeclaracoesECF.UsarECF.ChecaSerieECF(Me.cbModelo.Text, "", False) Then
+        If DeclaracoesECF.UsarECF.CapturaSerieECF(Me.cbModelo.Text, False) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -250,7 +250,7 @@ Partial Public Class Frm_Teste
     End Sub
 
     Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
-        If DeclaracoesECF.UsarECF.LeituraXECF(Me.cbModelo.Text, "1") Then
+        If DeclaracoesECF.UsarECF.LeituraXECF(Me.cbModelo.Text, "1", Config.Config_Perifericos_Serie_ECF, FTPFlexivel.ComCLS.comTempECF, Config.ConfigEstado) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -268,7 +268,7 @@ Partial Public Class Frm_Teste
         End If
         ' The result of the open-coupon check above is shown but does not stop the sale. From this
         ' step on, any failure skips every remaining step.
-        If DeclaracoesECF.UsarECF.AbreCupomECF(Me.cbModelo.Text, "", "MG", "", False) Then
+        If DeclaracoesECF.UsarECF.CupomAbreECF(Me.cbModelo.Text, "", "MG", "", False, "", "", "", FTPFlexivel.ComCLS.comTempECF) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -281,7 +281,7 @@ Partial Public Class Frm_Teste
         ' The loop runs six times, for counts 1 through 6.
         Dim vCont As Integer = 1
         While vCont <> 7
-            If DeclaracoesECF.UsarECF.ImprimeItemECF(Me.cbModelo.Text, "", "1234", "Teste Produto", "II", "I", "02", "3", "1,50", "%", "0", "", "MG", "", False) Then
+            If DeclaracoesECF.UsarECF.ImprimeItemECF(Me.cbModelo.Text, "", "1234", "Teste Produto", "II", "I", "02", "3", "1,50", "%", "0", "", "MG", "", False, "UN", False, "", "", FTPFlexivel.ComCLS.comTempECF) Then
                 Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
             Else
                 Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -293,7 +293,7 @@ Partial Public Class Frm_Teste
         End While
         ' Amounts are passed as text with a comma as the decimal separator, as in "1,00" and
         ' "100,00".
-        If DeclaracoesECF.UsarECF.TotalizaECF(Me.cbModelo.Text, "", "1,00", True, 1, "1", "SP", "", "1", False, False, False) Then
+        If DeclaracoesECF.UsarECF.TotalizaECF("", Me.cbModelo.Text, "", "1,00", True, 1, "1", "SP", "", "1", False, False, False, False, "", "", FTPFlexivel.ComCLS.comTempECF, Config.ConexaoDados, Config.Config_Perifericos_Numero_ECF, Config.Config_Data_Movimento_ECF, Config.CaixaNumero, Config.ConexaoDadosLocal, "", "", "6") Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -311,7 +311,7 @@ Partial Public Class Frm_Teste
             Exit Sub
         End If
 
-        If DeclaracoesECF.UsarECF.FechaCupomECF(Me.cbModelo.Text, "SELLERIO.NET O MELHOR SOFTWARE DO MERCADO !!") Then
+        If DeclaracoesECF.UsarECF.FechaCupomECF(Me.cbModelo.Text, "SELLERIO.NET O MELHOR SOFTWARE DO MERCADO !!", Config.ConfigEstado, False) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -339,7 +339,7 @@ Partial Public Class Frm_Teste
         ' The length is shown before printing so that the text size sent to the report can be
         ' checked.
         MsgBox(Me.txtConta.Text.Length & " Caracteres")
-        If DeclaracoesECF.UsarECF.ImprimeRelatorioGerencialECF(Me.cbModelo.Text, Me.txtConta.Text) Then
+        If DeclaracoesECF.UsarECF.ImprimeRelatorioGerencialECF(Me.cbModelo.Text, Me.txtConta.Text, "Gerenciais", Config.ConfigEstado, FTPFlexivel.ComCLS.comTempECF, Config.Config_Perifericos_Serie_ECF, Config.ConexaoDadosLocal, Config.Config_Data_Movimento_ECF, Config.CaixaNumero, ClasseFuncoesGerais.ConfigLoja, Config.Config_Perifericos_Numero_ECF) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -347,7 +347,7 @@ Partial Public Class Frm_Teste
         End If
 
         ' The report is closed even when printing failed.
-        If DeclaracoesECF.UsarECF.FechaRelatorioGerencialECF(Me.cbModelo.Text) Then
+        If DeclaracoesECF.UsarECF.FechaRelatorioGerencialECF(Me.cbModelo.Text, True) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -366,7 +366,7 @@ Partial Public Class Frm_Teste
 
     Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
         Dim vCOO As String
-        If Not DeclaracoesECF.UsarECF.ChecaCOOECF(Me.cbModelo.Text) Then
+        If Not DeclaracoesECF.UsarECF.ChecaCOOECF(Me.cbModelo.Text, False) Then
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
             Beep()
             Exit Sub
@@ -377,7 +377,7 @@ Partial Public Class Frm_Teste
 
         ' The amount passed here must agree with the payment form and value used in Button6 and
         ' Button8.
-        If DeclaracoesECF.UsarECF.AbreCupomVinculadoECF(Me.cbModelo.Text, "CARTAO", "100,00", vCOO) Then
+        If DeclaracoesECF.UsarECF.CupomVinculadoAbreECF(Me.cbModelo.Text, "CARTAO", "100,00", vCOO) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -400,7 +400,7 @@ Partial Public Class Frm_Teste
     End Sub
 
     Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
-        If Not DeclaracoesECF.UsarECF.CancelaItemECF(Me.cbModelo.Text, "2") Then
+        If Not DeclaracoesECF.UsarECF.CancelaItemECF(Me.cbModelo.Text, "2", Config.TerminalNumero, ClasseFuncoesGerais.ConfigLoja, FTPFlexivel.ComCLS.comTempECF, Config.ConexaoDadosLocal, Config.Config_Perifericos_Serie_ECF, Config.Config_Perifericos_Numero_ECF) Then
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
             Beep()
             Exit Sub
@@ -408,7 +408,7 @@ Partial Public Class Frm_Teste
     End Sub
 
     Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
-        If DeclaracoesECF.UsarECF.CarregaAliquotasECF(Me.cbModelo.Text) Then
+        If DeclaracoesECF.UsarECF.CarregaAliquotasECF(Me.cbModelo.Text, Config.ConfigEstado, FTPFlexivel.ComCLS.comTempECF, Config.Config_Perifericos_Serie_ECF, Config.ConexaoDadosLocal, Config.Config_Data_Movimento_ECF, Config.CaixaNumero, ClasseFuncoesGerais.ConfigLoja, Config.Config_Perifericos_Numero_ECF) Then
             Me.txtRetorno.Text = DeclaracoesECF.UsarECF.ExibeRetorno
         Else
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
@@ -418,7 +418,7 @@ Partial Public Class Frm_Teste
     End Sub
 
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
-        If Not DeclaracoesECF.UsarECF.ImprimeSangriaECF(Me.cbModelo.Text, "1,50") Then
+        If Not DeclaracoesECF.UsarECF.SangriaImprimeECF(Me.cbModelo.Text, "1,50", Config.Config_Perifericos_Serie_ECF, FTPFlexivel.ComCLS.comTempECF, Config.ConexaoDadosLocal, Config.Config_Data_Movimento_ECF, Config.CaixaNumero, ClasseFuncoesGerais.ConfigLoja, Config.Config_Perifericos_Numero_ECF, Config.ConfigEstado, "") Then
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
             Beep()
             Exit Sub
@@ -426,7 +426,7 @@ Partial Public Class Frm_Teste
     End Sub
 
     Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
-        If Not DeclaracoesECF.UsarECF.ImprimeSuprimentoECF(Me.cbModelo.Text, "1,50", "DINHEIRO") Then
+        If Not DeclaracoesECF.UsarECF.SuprimentoImprimeECF(Me.cbModelo.Text, "1,50", "DINHEIRO", Config.Config_Perifericos_Serie_ECF, FTPFlexivel.ComCLS.comTempECF, Config.ConexaoDadosLocal, Config.Config_Data_Movimento_ECF, Config.CaixaNumero, ClasseFuncoesGerais.ConfigLoja, Config.Config_Perifericos_Numero_ECF, Config.ConfigEstado) Then
             Me.txtRetorno.Text = ">>>>>>>" & DeclaracoesECF.UsarECF.ExibeErro & "!!!!!!!!!!!!!!!!!"
             Beep()
             Exit Sub
