@@ -3271,14 +3271,26 @@ CREATE TABLE [G-ECF Comandos] (
 [Servidor G-ECF] varchar(100) NULL,
 [Finalizado] bit NULL DEFAULT 0,
 [Funcao] varchar(100) NULL,
-[Nº Cupom] int NULL
+[Nº Cupom] int NULL,
+[Data/Hora] datetime NULL,
+[Conexao] varchar(255) NULL,
+[TEF] bit NULL DEFAULT 0,
+[Contra Vale] bit NULL DEFAULT 0,
+[Conta] bit NULL DEFAULT 0,
+[Tipo TEF] varchar(255) NULL,
+[Vinculado] bit NULL DEFAULT 0,
+[Nome Gerencial] varchar(255) NULL,
+[RecebimentoIniciadoNaComanda] bit NULL DEFAULT 0,
+[GuidVenda] varchar(255) NULL,
+[TefPorDll] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [G-ECF Configurações] (
 [Porta ECF] int NULL DEFAULT 0,
 [Série Ecf] varchar(100) NULL,
 [CNPJ_ECF] varchar(20) NULL,
-[Modelo ECF] varchar(100) NULL
+[Modelo ECF] varchar(100) NULL,
+[Modelo Gaveta] varchar(100) NULL
 )
 GO
 CREATE TABLE [G-ECF Dados] (
@@ -10103,7 +10115,7 @@ CREATE PROCEDURE [GECF_Comandos_Insert]
 @guidVendaGravar varchar(255) = NULL,
 @tefPorDll bit = NULL
 AS
-INSERT INTO [G-ECF Comandos] ([Nsu], [Nº Cupom], [Finalizado]) VALUES (@Nsu, @Nº_Cupom, @Finalizado)
+INSERT INTO [G-ECF Comandos] ([Nsu], [Funcao], [Data/Hora], [Servidor G-ECF], [Nº Cupom], [Conexao], [Finalizado], [TEF], [Contra Vale], [Conta], [Tipo TEF], [Vinculado], [Nome Gerencial], [RecebimentoIniciadoNaComanda], [GuidVenda], [TefPorDll]) VALUES (@Nsu, @NumeroCodigo, @DayHour, @Servidor, @Nº_Cupom, @Conn, @Finalizado, @TEF, @CV, @Conta, @TipoTEF, @Vinculado, @NomeGerencial, @recebimentoIniciadoNaComanda, @guidVendaGravar, @tefPorDll)
 GO
 CREATE PROCEDURE [GECF_Dados_Insert]
 @arzNSU decimal(18,4) = NULL,

@@ -1,7 +1,7 @@
 Imports System.Drawing.Printing
 Imports System.Data.OleDb
 Imports System.IO
-Imports System.String
+Imports System
 Imports ClassesMisterChefNet.Configuracoes
 Imports Util
 Imports Util.Conversoes
@@ -36,7 +36,7 @@ Module Modulo
     ''' Mid. Returns True only when the disk serial matches, the expiry date and run count are not
     ''' exceeded, and the G-ECF flag is set. Any failure shows a message and returns False.
     ''' </summary>
-    Public Function licenca(ByVal retorno As String, ByVal frm) As Boolean
+    Public Function licenca(ByVal retorno As String, ByVal frm As Object) As Boolean
         licenca = False
         Try
             Dim ClasseCrip As New ClasseCriptografia
@@ -187,7 +187,7 @@ Module Modulo
         End Try
     End Function
 
-    Public Sub focoApaga(ByVal objeto, ByVal limpa As Boolean)
+    Public Sub focoApaga(ByVal objeto As Object, ByVal limpa As Boolean)
         Try
             If limpa Then
                 objeto.text = ""
@@ -275,7 +275,7 @@ Module Modulo
         End Try
     End Sub
 
-    Public Sub desbloqueia(ByVal botao, ByVal atalho As Shortcut)
+    Public Sub desbloqueia(ByVal botao As Object, ByVal atalho As Shortcut)
         Try
             botao.Enabled = True
             botao.Shortcut = atalho
