@@ -540,16 +540,16 @@ Module Modulo
     End Sub
 
 
-    Public Function CotepTelaPririro() As Boolean
+    Public Function CotepTelaBematech() As Boolean
 
-        CotepTelaPririro = False
+        CotepTelaBematech = False
 
         Try
-            Dim ObjFormEmUso As New FRM_Pririro
+            Dim ObjFormEmUso As New FRM_Bematech
 
             ObjFormEmUso.ShowDialog()
 
-            CotepTelaPririro = True
+            CotepTelaBematech = True
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)

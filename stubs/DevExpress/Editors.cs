@@ -302,6 +302,8 @@ namespace DevExpress.XtraEditors.Repository
         public RepositoryItemTimeEdit VistaTimeProperties => time ?? (time = new RepositoryItemTimeEdit());
         public DateTime MinValue { get; set; } = DateTime.MinValue;
         public DateTime MaxValue { get; set; } = DateTime.MaxValue;
+        // the calendar's header in the drop-down (the plain calendar draws its own)
+        public AppearanceObject AppearanceDropDownHeader { get; } = new AppearanceObject();
         internal override Type EditorType => typeof(DateEdit);
     }
 

@@ -8,6 +8,7 @@
 #include <stdlib.h>
 #include <string.h>
 #include <time.h>
+#include <sys/stat.h>
 
 static char serie[32] = "BE091010100011234567", cnpj[32] = "00000000000000", ie[32] = "ISENTO";
 static long long coo, ccf, crz, cro = 1, gnf, cer, gt, cancelado, subtotal, pago, desconto;
@@ -220,3 +221,29 @@ int Bematech_FI_FechaPortaSerial(void) { return 1; }
 int Bematech_FI_ProgramaTruncamento(void) { return 1; }
 int Bematech_FI_AcionaGaveta(void) { return imprime("AcionaGaveta", "", "", ""); }
 int Bematech_FI_AcionaGuilhotinaMFD(const char *modo) { return imprime("AcionaGuilhotina", modo, "", ""); }
+
+/* the day's CAT-52 (Cotepe) file, written from the printer's memory into C:/Bematech (the
+   driver's folder) as the driver names it: BEF, the serial's last five characters, and an
+   extension of day, month and year (two digits) each as one base-36 digit (31/12/26: .VCQ);
+   E01 the ECF (serial, make, model), E02 the user (CNPJ, IE), E12 the date's counters (CRZ,
+   COO, CRO) and grand total in cents. The date comes as dd/mm/yyyy. */
+static char base36(int v) { return (char)(v < 10 ? '0' + v : 'A' + v - 10); }
+
+int Bematech_FI_GeraRegistrosCAT52MFD(const char *arquivo, const char *data)
+{
+    int d, m, a;
+    char nome[256];
+    carrega();
+    if (!data || sscanf(data, "%d/%d/%d", &d, &m, &a) != 3 || d < 1 || d > 31 || m < 1 || m > 12) return 0;
+    mkdir("C:", 0777);
+    mkdir("C:/Bematech", 0777);
+    snprintf(nome, sizeof nome, "C:/Bematech/BEF%s.%c%c%c", serie + (strlen(serie) > 5 ? strlen(serie) - 5 : 0),
+             base36(d), base36(m), base36(a % 100));
+    FILE *f = fopen(nome, "w");
+    if (!f) return 0;
+    fprintf(f, "E01%-20s%-20s%-20s\r\n", serie, "BEMATECH", "MP-2000 TH FI");
+    fprintf(f, "E02%-20s%-14s%-14s\r\n", serie, cnpj, ie);
+    fprintf(f, "E12%-20s%04d%02d%02d%06lld%09lld%06lld%018lld\r\n", serie, a, m, d, crz, coo, cro, gt);
+    fclose(f);
+    return imprime("GeraRegistrosCAT52MFD", arquivo, data, nome);
+}

@@ -1,0 +1,61 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The Bematech screen of the CAT-52 generator (FRM_Bematech), opened as the main form opens it
+''' once the licence has passed: for each day of the period the printer writes the day's Cotepe file
+''' (the BemaFI32.dll stand-in writes it from its memory into C:/Bematech), and the screen lists the
+''' files it finds there.
+''' </summary>
+Public Class CotepeTests
+
+    Public Sub New()
+        Ambiente.Prepara()
+    End Sub
+
+    ' J-030-2: a two-day period gives one file a day, listed with its date
+    <Fact>
+    Public Sub ArquivosDoPeriodoGeradosEListados()
+        Config.Config_Perifericos_Modelo_ECF = "BEMATECH MP2000" ' the ECF model the settings load leaves
+        If Directory.Exists("C:/Bematech") Then Directory.Delete("C:/Bematech", True)
+        Dim tela As New Gerador_de_Arquivo_Cotep.FRM_Bematech
+        Dim tipo = GetType(Gerador_de_Arquivo_Cotep.FRM_Bematech)
+        Dim campo = Function(nome As String) tipo.GetField("_" & nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tela)
+        tela.Show()
+        CType(campo("txtDataInicio"), DevExpress.XtraEditors.DateEdit).DateTime = New Date(2026, 12, 1)
+        CType(campo("txtDataFim"), DevExpress.XtraEditors.DateEdit).DateTime = New Date(2026, 12, 2)
+
+        ' the operator answers Yes to the warning, and OK to the result
+        Dim mensagens As New List(Of String)
+        Dim relogio As New Timer With {.Interval = 100}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                         mensagens.Add(String.Join("|", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
+                                         f.DialogResult = If(mensagens.Last().Contains("continuar ?"), DialogResult.Yes, DialogResult.OK)
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Dim gerou = CBool(tipo.GetMethod("CotepArquivoBematech", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, Nothing))
+        relogio.Dispose()
+
+        Assert.True(gerou, String.Join(" / ", mensagens))
+        Dim arquivos = Directory.GetFiles("C:/Bematech", "BEF*").Select(Function(a) Path.GetFileName(a)).OrderBy(Function(a) a).ToList()
+        Assert.Equal({"BEF34567.1CQ", "BEF34567.2CQ"}, arquivos)
+        Assert.StartsWith("E01BE091010100011234567", File.ReadAllText("C:/Bematech/BEF34567.1CQ"))
+        Dim lista = CType(CType(campo("GridControl1"), DevExpress.XtraGrid.GridControl).DataSource, DataTable)
+        Assert.Equal(2, lista.Rows.Count)
+        Assert.Equal("01/12/2026", CStr(lista.Rows(0)("Data")))
+        tela.Close()
+    End Sub
+    ' the start's licence check (AtribuiLicenca) refuses a record whose disk key is not this machine's
+    <Fact>
+    Public Sub LicencaDeOutraMaquinaRecusada()
+        Dim modulo = GetType(Gerador_de_Arquivo_Cotep.FRM_Bematech).Assembly.GetType("Gerador_de_Arquivo_Cotep.Modulo")
+        Dim aceita As Boolean = True
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() aceita = CBool(modulo.GetMethod("AtribuiLicenca").Invoke(Nothing, {New String("9"c, 3000), Nothing})))
+        Assert.False(aceita)
+        Assert.Contains(mensagens, Function(m) m.Contains("chave de segurança 1"))
+    End Sub
+End Class
