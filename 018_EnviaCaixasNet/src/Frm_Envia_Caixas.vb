@@ -83,7 +83,7 @@ Public Class Frm_Envia_Caixas
 
                 Else
 
-                    If AtribuiLicenca(s, Me) = False Then
+                    If leSeguranca(s, Me) = False Then
 
                         End
 

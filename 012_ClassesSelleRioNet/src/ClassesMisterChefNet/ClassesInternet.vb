@@ -63,7 +63,9 @@ Public Class ClassesInternet
 
     Private Declare Function InternetCloseHandle Lib "wininet.dll" (ByVal hInet As Integer) As Short
     Private Declare Function InternetConnect Lib "wininet.dll" Alias "InternetConnectA" (ByVal hInternetSession As Integer, ByVal sServerName As String, ByVal nServerPort As Short, ByVal sUserName As String, ByVal sPassword As String, ByVal lService As Integer, ByVal lFlags As Integer, ByVal lContext As Integer) As Integer
-    Private Declare Function InternetOpen Lib "wininet.dll" Alias "InternetOpenA" (ByVal sAgent As String, ByVal lAccessType As Integer, ByVal sProxyName As String, ByVal sProxyBypass As String, ByVal lFlags As Integer) As Integer
+    ' the proxy arguments are passed as Nothing: plain ANSI strings (Mono's marshalling of a VB
+    ' Declare's ByVal String as a string buffer fails on Nothing)
+    Private Declare Function InternetOpen Lib "wininet.dll" Alias "InternetOpenA" (<MarshalAs(UnmanagedType.LPStr)> ByVal sAgent As String, ByVal lAccessType As Integer, <MarshalAs(UnmanagedType.LPStr)> ByVal sProxyName As String, <MarshalAs(UnmanagedType.LPStr)> ByVal sProxyBypass As String, ByVal lFlags As Integer) As Integer
     Private Declare Function FtpSetCurrentDirectory Lib "wininet.dll" Alias "FtpSetCurrentDirectoryA" (ByVal hFtpSession As Integer, ByVal lpszDirectory As String) As Boolean
     Private Declare Function FtpGetCurrentDirectory Lib "wininet.dll" Alias "FtpGetCurrentDirectoryA" (ByVal hFtpSession As Integer, ByVal lpszCurrentDirectory As String, ByRef lpdwCurrentDirectory As Integer) As Integer
     Private Declare Function FtpCreateDirectory Lib "wininet.dll" Alias "FtpCreateDirectoryA" (ByVal hFtpSession As Integer, ByVal lpszDirectory As String) As Boolean
@@ -664,6 +666,8 @@ Public Class ClassesInternet
             Select Case Grupo
                 Case "SALAD CREATIONS"
                     Dim SendToCaixa As New com.ixmenix.socket.scr.Service
+                    ' the service's address is a setting of the XML sending ([Envio XML] Url)
+                    SendToCaixa.Url = Config.LeDadoArquivoIni("Envio XML", "Url", SendToCaixa.Url, "C:\Ms\Sellerionet\Sellerionet.ini")
                     Resposta = SendToCaixa.ReportDailySales(TextoXML)
                     ' The service answers with text, and only "TRUE" in any letter case counts as
                     ' success. Any other answer is shown to the user and the result stays False. A
@@ -687,6 +691,8 @@ Public Class ClassesInternet
             Select Case Grupo
                 Case "SALAD CREATIONS"
                     Dim SendToCaixa As New com.ixmenix.socket.scr.Service
+                    ' the service's address is a setting of the XML sending ([Envio XML] Url)
+                    SendToCaixa.Url = Config.LeDadoArquivoIni("Envio XML", "Url", SendToCaixa.Url, "C:\Ms\Sellerionet\Sellerionet.ini")
                     Resposta = SendToCaixa.ReportWeeklySales(TextoXML)
                     ' Same rule as the daily report: only a "TRUE" answer in any letter case
                     ' counts as success.
