@@ -3969,7 +3969,15 @@ CREATE TABLE [Monitor] (
 [1/3] varchar(100) NULL,
 [contador unico] int NULL,
 [ItemCancelado] bit NULL DEFAULT 0,
-[GuidVendaGravar] varchar(50) NULL
+[GuidVendaGravar] varchar(50) NULL,
+[Nome Produto] varchar(100) NULL,
+[Quantidade] float NULL,
+[Observação] varchar(255) NULL,
+[Quantidade Produzida] float NULL DEFAULT 0,
+[Entregar na Mesa] int NULL,
+[Retirada Balcao] bit NULL DEFAULT 0,
+[Nome Balcao] varchar(100) NULL,
+[TelaOrigem] varchar(100) NULL
 )
 GO
 CREATE TABLE [Monitor Local] (
@@ -10277,11 +10285,15 @@ CREATE PROCEDURE [Imprime_Monitor_Insert]
 @item_Cancelado bit = NULL,
 @GuidVenda varchar(255) = NULL
 AS
-INSERT INTO [Imprime Monitor] ([item Codigo], [item Produto], [item Quantidade], [item Condimento], [Cupom Balcao], [Quantidade Produzida], [item Local], [item Apagado], [m Esa], [Entregar Mesa], [Cupom Entrega], [Retirada Balcao], [Nome Balcao], [item Um3], [item Count], [Frm Venda], [item Cancelado], [GuidVenda]) VALUES (@item_Codigo, @item_Produto, @item_Quantidade, @item_Condimento, @Cupom_Balcao, @Quantidade_Produzida, @item_Local, @item_Apagado, @m_Esa, @Entregar_Mesa, @Cupom_Entrega, @Retirada_Balcao, @Nome_Balcao, @item_Um3, @item_Count, @Frm_Venda, @item_Cancelado, @GuidVenda)
+-- the item goes to the order monitor's [Monitor] (064 reads it by production point), numbered in arrival order
+INSERT INTO [Monitor] ([Código Produto], [Nome Produto], [Quantidade], [Observação], [Nº Cupom], [Quantidade Produzida], [Local Impressão], [Apagado], [Mesa], [Entregar na Mesa], [Nº Cupom Entrega], [Retirada Balcao], [Nome Balcao], [1/3], [Contador Inteiros], [TelaOrigem], [ItemCancelado], [GuidVendaGravar], [Contador Unico])
+SELECT @item_Codigo, @item_Produto, @item_Quantidade, @item_Condimento, @Cupom_Balcao, @Quantidade_Produzida, @item_Local, @item_Apagado, @m_Esa, @Entregar_Mesa, @Cupom_Entrega, @Retirada_Balcao, @Nome_Balcao, @item_Um3, @item_Count, @Frm_Venda, @item_Cancelado, @GuidVenda, ISNULL((SELECT MAX([Contador Unico]) FROM [Monitor]), 0) + 1
 GO
 CREATE PROCEDURE [Imprime_Monitor_Select]
+@nome varchar(100) = NULL
 AS
-SELECT * FROM [Imprime Monitor]
+-- the items of one production point still to make, in arrival order: code, product, observation, quantity asked, quantity made, the item's counter
+SELECT [Código Produto], [Nome Produto], [Observação], [Quantidade], ISNULL([Quantidade Produzida], 0), [Contador Unico] FROM [Monitor] WHERE [Local Impressão] = @nome AND ISNULL([Apagado], 0) = 0 AND ISNULL([ItemCancelado], 0) = 0 ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [Imprime_Monitor_Select_Produtos]
 @m_Esa decimal(18,4) = NULL,
@@ -10308,12 +10320,13 @@ SELECT * FROM [Imprime Monitor] WHERE (@loja IS NULL OR [loja] = @loja)
 GO
 CREATE PROCEDURE [Imprime_Monitor_Update]
 @codigo float = NULL,
-@Código_Produto float = NULL,
+@Nome_Produto varchar(255) = NULL,
 @Observação varchar(255) = NULL,
 @deleta bit = NULL,
 @contador int = NULL
 AS
-UPDATE [Imprime Monitor] SET [Observação] = @Observação, [deleta] = @deleta WHERE [codigo] = @codigo AND [Código Produto] = @Código_Produto AND [contador] = @contador
+-- one more unit of the item made; @deleta finishes it (all units made), numbered in the order items finish
+UPDATE [Monitor] SET [Quantidade Produzida] = ISNULL([Quantidade Produzida], 0) + 1, [Apagado] = @deleta, [Contador Finalização] = CASE WHEN @deleta = 1 THEN (SELECT ISNULL(MAX([Contador Finalização]), 0) + 1 FROM [Monitor]) ELSE [Contador Finalização] END WHERE [Código Produto] = @codigo AND [Contador Unico] = @contador
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Carrega_Grade]
 AS

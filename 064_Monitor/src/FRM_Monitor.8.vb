@@ -155,58 +155,58 @@ Partial Public Class FRM_Monitor
     ''' Each handler passes its own panel number. That number must match the suffix of the controls
     ''' that ProduziuItem reads in the matching case.
     ''' </summary>
-    Private Sub btnQtdeEntregue1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue1.Click
         ProduziuItem(1)
     End Sub
-    Private Sub btnQtdeEntregue2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue2.Click
         ProduziuItem(2)
     End Sub
-    Private Sub btnQtdeEntregue3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue3.Click
         ProduziuItem(3)
     End Sub
-    Private Sub btnQtdeEntregue4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue4.Click
         ProduziuItem(4)
     End Sub
-    Private Sub btnQtdeEntregue5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue5.Click
         ProduziuItem(5)
     End Sub
-    Private Sub btnQtdeEntregue6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue6.Click
         ProduziuItem(6)
     End Sub
-    Private Sub btnQtdeEntregue7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue7.Click
         ProduziuItem(7)
     End Sub
-    Private Sub btnQtdeEntregue8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue8.Click
         ProduziuItem(8)
     End Sub
-    Private Sub btnQtdeEntregue9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue9.Click
         ProduziuItem(9)
     End Sub
-    Private Sub btnQtdeEntregue10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue10.Click
         ProduziuItem(10)
     End Sub
-    Private Sub btnQtdeEntregue11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue11.Click
         ProduziuItem(11)
     End Sub
-    Private Sub btnQtdeEntregue12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue12.Click
         ProduziuItem(12)
     End Sub
-    Private Sub btnQtdeEntregue13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue13.Click
         ProduziuItem(13)
     End Sub
-    Private Sub btnQtdeEntregue14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue14.Click
         ProduziuItem(14)
     End Sub
-    Private Sub btnQtdeEntregue15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue15.Click
         ProduziuItem(15)
     End Sub
-    Private Sub btnQtdeEntregue16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue16.Click
         ProduziuItem(16)
     End Sub
-    Private Sub btnQtdeEntregue17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue17.Click
         ProduziuItem(17)
     End Sub
-    Private Sub btnQtdeEntregue18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQtdeEntregue18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtdeEntregue18.Click
         ProduziuItem(18)
     End Sub
     ''' <summary>

@@ -72,7 +72,7 @@ Partial Public Class FRM_Monitor
 
         ' This only warns. Execution continues after the message.
         If Licenca_Revenda Then
-            MsgBox("Este aplicativo é de uso exclusivo para revendedores. Esta versão não pode ser comercializada. O uso em clientes para demo por mais de 3 dias uteis caracteriza PIRATARIA. Em caso de dúvidas denuncie: " & Config.TelefoneSellerioDivulgacao, MsgBoxStyle.Exclamation, Config.paf_nome)
+            MsgBox("Este aplicativo é de uso exclusivo para revendedores. Esta versão não pode ser comercializada. O uso em clientes para demo por mais de 3 dias uteis caracteriza PIRATARIA. Em caso de dúvidas denuncie: " & Config.TelefoneMisterchefDivulgacao, MsgBoxStyle.Exclamation, Config.paf_nome)
         End If
 
         ' The system configuration must load before the display mode is chosen. Failure ends the

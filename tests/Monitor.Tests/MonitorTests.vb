@@ -1,0 +1,120 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.Serialization
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The order monitor (064) for one production point behind its licence check (the settings loaded
+''' as a passed check leaves them): the items the till sent to [Monitor] fill its slots, a touch
+''' on a slot's "made" button counts one unit and finishes the item at its quantity, and the last
+''' finished item can be restored.
+''' </summary>
+Public Class MonitorTests
+    Implements IDisposable
+    Private Const Ponto As String = "ZZ MONITOR TESTE"
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ambiente.Consulta("DELETE FROM [Monitor] WHERE [Local Impressão] = '" & Ponto & "'")
+    End Sub
+
+    Public Sub New()
+        Ambiente.Prepara()
+        If Not File.ReadAllText(Path.Combine(Ambiente.Pasta, "C:/Ms/dravedex/dravedex.ini")).Contains("[Monitor]") Then
+            File.AppendAllLines(Path.Combine(Ambiente.Pasta, "C:/Ms/dravedex/dravedex.ini"), {"[Monitor]", "KDS=0", "Local=" & Ponto})
+        End If
+        Assert.True((New ClasseFuncoesGerais).ConfiguracaoTeltaBex(True, False))
+        Ambiente.Consulta("DELETE FROM [Monitor] WHERE [Local Impressão] = '" & Ponto & "'")
+    End Sub
+
+    Private Shared Function Membro(ByVal objeto As Object, ByVal nome As String) As Object
+        Dim tipo = objeto.GetType()
+        Dim p = tipo.GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        If p IsNot Nothing Then Return p.GetValue(objeto)
+        Return tipo.GetField(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(objeto)
+    End Function
+
+    Private Shared Function Controles(ByVal pai As Control) As IEnumerable(Of Control)
+        Return pai.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controles(c)))
+    End Function
+
+    Private Shared Function Chama(ByVal objeto As Object, ByVal nome As String, ParamArray args As Object()) As Object
+        Return objeto.GetType().GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(objeto, args)
+    End Function
+
+    ''' <summary>The monitor as its constructor leaves it after the licence check, its slots loaded by its timer's work.</summary>
+    Private Shared Function Monitor() As Global.Monitor.FRM_Monitor
+        Dim tela = CType(FormatterServices.GetUninitializedObject(GetType(Global.Monitor.FRM_Monitor)), Global.Monitor.FRM_Monitor)
+        GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(tela, Nothing)
+        For Each campo In GetType(Global.Monitor.FRM_Monitor).GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Where(Function(f) f.DeclaringType Is GetType(Global.Monitor.FRM_Monitor) AndAlso f.FieldType Is GetType(String))
+            If campo.GetValue(tela) Is Nothing Then campo.SetValue(tela, "")
+        Next
+        GetType(Global.Monitor.FRM_Monitor).GetField("kdsTempo").SetValue(tela, 5000)
+        Chama(tela, "InitializeComponent")
+        tela.Show()
+        ' Load's work (its handler is joined by the constructor): the slots cleared, the production
+        ' point from the INI, then the timer's
+        Chama(tela, "limpa")
+        Chama(tela, "nome")
+        Chama(tela, "monitorCarrega", Membro(tela, "local"))
+        Return tela
+    End Function
+
+    Private Shared Function Item(ByVal quantidade As Integer) As Integer
+        Ambiente.Consulta("Execute Imprime_Monitor_Insert 901, 'X-BURGUER', " & quantidade & ", 'SEM CEBOLA', 15, 0, '" & Ponto & "', 0, 7, 0, 0, 0, '', 0, 1, 'MESAS', 0, '" & Guid.NewGuid().ToString() & "'")
+        Return CInt(Ambiente.Consulta("SELECT MAX([Contador Unico]) FROM [Monitor] WHERE [Local Impressão] = '" & Ponto & "'").Rows(0)(0))
+    End Function
+
+    ' J-064-1: an item in [Monitor] shows in a slot; each touch counts a unit, the last one finishes it
+    <Fact>
+    Public Sub ItemAparecenoPainelEEntregaAtualiza()
+        Dim contador = Item(2)
+        Dim tela = Monitor()
+        Try
+            Assert.True(CType(Membro(tela, "pnlPaineis1"), Control).Visible)
+            Assert.Equal("X-BURGUER", CType(Membro(tela, "btnNomeProduto1"), Control).Text)
+            Assert.Equal("SEM CEBOLA", CType(Membro(tela, "btnObservacao1"), Control).Text)
+            Assert.Equal("2", CType(Membro(tela, "btnQtdeSolicitada1"), Control).Text)
+            Assert.False(CType(Membro(tela, "pnlPaineis2"), Control).Visible)
+
+            CType(Membro(tela, "btnQtdeEntregue1"), Button).PerformClick()
+            Dim linha = Ambiente.Consulta("SELECT [Quantidade Produzida], [Apagado] FROM [Monitor] WHERE [Contador Unico] = " & contador).Rows(0)
+            Assert.Equal(1.0, CDbl(linha(0)))
+            Assert.False(CBool(linha(1)))
+            Assert.Equal("1", CType(Membro(tela, "btnQtdeEntregue1"), Control).Text)
+
+            CType(Membro(tela, "btnQtdeEntregue1"), Button).PerformClick()
+            Assert.True(CBool(Ambiente.Consulta("SELECT [Apagado] FROM [Monitor] WHERE [Contador Unico] = " & contador).Rows(0)(0)))
+            Assert.False(CType(Membro(tela, "pnlPaineis1"), Control).Visible)
+        Finally
+            tela.Dispose()
+        End Try
+    End Sub
+
+    ' J-064-1 "Restaurar Último": the last finished item comes back to its slot
+    <Fact>
+    Public Sub RestauraUltimoItemFinalizado()
+        Dim contador = Item(1)
+        Dim tela = Monitor()
+        Try
+            CType(Membro(tela, "btnQtdeEntregue1"), Button).PerformClick()
+            Assert.False(CType(Membro(tela, "pnlPaineis1"), Control).Visible)
+            ' the question answered Yes, the notice closed
+            Dim relogio As New Timer With {.Interval = 100}
+            AddHandler relogio.Tick, Sub()
+                                         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                             Dim sim = Controles(f).OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse {"Yes", "Sim"}.Contains(b.Text.Replace("&", "")))
+                                             If sim IsNot Nothing Then sim.PerformClick() Else f.Close()
+                                         Next
+                                     End Sub
+            relogio.Start()
+            CType(Membro(tela, "btnRestaurar"), Button).PerformClick()
+            relogio.Dispose()
+            Assert.False(CBool(Ambiente.Consulta("SELECT [Apagado] FROM [Monitor] WHERE [Contador Unico] = " & contador).Rows(0)(0)))
+            Assert.True(CType(Membro(tela, "pnlPaineis1"), Control).Visible)
+        Finally
+            tela.Dispose()
+        End Try
+    End Sub
+
+End Class
