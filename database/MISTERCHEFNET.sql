@@ -2179,7 +2179,9 @@ CREATE TABLE [Controle Acesso] (
 [PED] bit NULL DEFAULT 0,
 [PDV] bit NULL DEFAULT 0,
 [Retaguarda] bit NULL DEFAULT 0,
-[NFe] bit NULL DEFAULT 0
+[NFe] bit NULL DEFAULT 0,
+[Terminal] int NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Controle Tablita] (
@@ -8744,30 +8746,43 @@ AS
 SELECT * FROM [Controle Tablita]
 GO
 CREATE PROCEDURE [ControleAcessoDelete]
-@operador decimal(18,4) = NULL,
-@p2 decimal(18,4) = NULL,
-@Loja int = NULL
+@Operador int = 0,
+@Terminal int = 0,
+@Loja int = NULL,
+@PED bit = 0
 AS
-SELECT * FROM [Controle Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Operador 0: any operator's session on @Terminal; @Terminal 0: the operator's session on any terminal
+DELETE FROM [Controle Acesso]
+WHERE (ISNULL(@Operador, 0) = 0 OR [Código Funcionário] = @Operador)
+AND (ISNULL(@Terminal, 0) = 0 OR [Terminal] = @Terminal)
+AND (@Loja IS NULL OR [Loja] = @Loja)
+AND ISNULL([PED], 0) = ISNULL(@PED, 0)
 GO
 CREATE PROCEDURE [ControleAcessoInsert]
-@operador decimal(18,4) = NULL,
-@guid_value varchar(255) = NULL,
-@TerminalNumero decimal(18,4) = NULL,
+@Operador int = NULL,
+@GUID varchar(50) = NULL,
+@Terminal int = NULL,
 @Loja int = NULL,
-@getPed bit = NULL
+@PED bit = 0
 AS
-SELECT * FROM [Controle Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (@Operador, @GUID, @Terminal, @Loja, ISNULL(@PED, 0), GETDATE())
 GO
 CREATE PROCEDURE [ControleAcessoSelect]
-@p1 decimal(18,4) = NULL,
-@TerminalNumero decimal(18,4) = NULL,
+@Operador int = 0,
+@Terminal int = 0,
 @Loja int = NULL,
-@getPed bit = NULL,
-@ModoSistema bit = NULL,
-@ModoSistema2 bit = NULL
+@PED bit = 0,
+@VendaBalcao bit = 0,
+@VendaMesa bit = 0,
+@VendaEntrega bit = 0
 AS
-SELECT * FROM [Controle Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Operador 0: any operator; @Terminal 0: any terminal; @Loja NULL: any store
+-- unused: @VendaBalcao @VendaMesa @VendaEntrega (a terminal holds one session whatever the sale screen)
+SELECT [Código Funcionário], [Terminal], [GUID], [Data/Hora] FROM [Controle Acesso]
+WHERE (ISNULL(@Operador, 0) = 0 OR [Código Funcionário] = @Operador)
+AND (ISNULL(@Terminal, 0) = 0 OR [Terminal] = @Terminal)
+AND (@Loja IS NULL OR [Loja] = @Loja)
+AND ISNULL([PED], 0) = ISNULL(@PED, 0)
 GO
 CREATE PROCEDURE [CotacaodePrecos_Insert]
 @Código_Cotação int = NULL,
@@ -14230,7 +14245,7 @@ CREATE PROCEDURE [Controle_Acesso_Update]
 @Terminal int = NULL,
 @Operador int = NULL
 AS
-UPDATE [Controle Acesso] SET [Código Funcionário] = @Operador, [Data/Hora] = getdate() WHERE [Código Funcionário] = @OperadorAnterior
+UPDATE [Controle Acesso] SET [Código Funcionário] = @Operador, [Data/Hora] = GETDATE() WHERE [Código Funcionário] = @OperadorAnterior AND [Terminal] = @Terminal
 GO
 INSERT INTO [Lojas] ([Código Loja], [NOME LOJA], [Razão Social], [Estado], [Cidade]) VALUES (1, 'LOJA 1', 'LOJA 1', 'SP', 'SAO PAULO')
 GO
