@@ -10371,38 +10371,45 @@ AS
 SELECT [Código Funcionário], [Nome Funcionário], [Senha] FROM [Funcionários] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [FuncionariosAcessoDelete]
-@Código_Funcionário int = NULL,
-@GetRowCellDisplayText varchar(255) = NULL
+@CodigoFuncionario int = NULL,
+@Tela varchar(100) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários Acesso] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário)
+DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = @CodigoFuncionario AND [Tela] = @Tela AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [FuncionariosAcessoDeleteTodos]
-@Código_Funcionário int = NULL
+@CodigoFuncionario int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários Acesso] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário)
+DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [FuncionariosAcessoInsert]
-@Codigo decimal(18,4) = NULL,
-@Tela varchar(255) = NULL,
-@Modulo varchar(255) = NULL,
+@CodigoFuncionario int = NULL,
+@Tela varchar(100) = NULL,
+@Modulo varchar(50) = NULL,
 @Incluir bit = NULL,
 @Gravar bit = NULL,
 @Excluir bit = NULL,
 @Visualizar bit = NULL,
-@Operador varchar(255) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Operador (the rights table keeps no author)
+DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = @CodigoFuncionario AND [Tela] = @Tela AND [Loja] = @Loja
+INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Tela], [Modulo], [Incluir], [Gravar], [Excluir], [Visualizar], [Loja])
+VALUES (@CodigoFuncionario, @Tela, @Modulo, @Incluir, @Gravar, @Excluir, @Visualizar, @Loja)
 GO
 CREATE PROCEDURE [FuncionariosAcessoLojaDelete]
 AS
 SELECT * FROM [Funcionários Acesso]
 GO
 CREATE PROCEDURE [FuncionariosAcessoLojaInsert]
-@p1 decimal(18,4) = NULL,
+@CodigoFuncionario int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the store joins the stores the employee works in (loja_usuario)
+IF NOT EXISTS (SELECT 1 FROM [loja_usuario] WHERE [usuario] = @CodigoFuncionario AND [Loja] = @Loja)
+INSERT INTO [loja_usuario] ([usuario], [Loja]) VALUES (@CodigoFuncionario, @Loja)
 GO
 CREATE PROCEDURE [FuncionariosCadastroTelasSelect]
 AS
