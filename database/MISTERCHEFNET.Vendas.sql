@@ -210,18 +210,6 @@ CREATE PROCEDURE [CaixasemUso_Update]
 AS
 UPDATE [Caixas em Uso] SET [Em Processo] = @EmProcesso WHERE [Numero Caixa] = @NumeroCaixa
 GO
-CREATE PROCEDURE [Status_Mesa_Insert]
-@Mesa int = NULL,
-@Terminal int = NULL
-AS
-INSERT INTO [StatusMesa] ([Mesa], [Terminal]) VALUES (@Mesa, @Terminal)
-GO
-CREATE PROCEDURE [Status_Mesa_Delete]
-@Mesa int = NULL,
-@Terminal int = NULL
-AS
-DELETE FROM [StatusMesa] WHERE [Mesa] = @Mesa AND [Terminal] = @Terminal
-GO
 CREATE PROCEDURE [Status_Entrega_Insert]
 @Pedido int = NULL,
 @Terminal int = NULL
