@@ -1,0 +1,220 @@
+Imports System.IO
+Imports System.IO.Compression
+Imports System.Reflection
+Imports System.Runtime.Serialization
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The jobs of the tools program (019, Frm_Ferramentas) through its own routines and menu items,
+''' on the main window as it stands after its start (its designer, the settings read, no
+''' multi-store licence), for a store of the tests' own (991) on the SQL Server stand-in.
+''' </summary>
+Public Class FerramentasTests
+    Private Const Loja As String = "991"
+    Private Shared ReadOnly Funcoes As Type = GetType(Frm_Ferramentas).Assembly.GetType("Ferramentas.Frm_FuncoesFerramentas")
+
+    Public Sub New()
+        Ambiente.Prepara()
+        ' what the start leaves: the settings read (SelecionaCarregaConfig, then CarregaInicio's
+        ' ConfiguracaoMrCHEF), and the store the tests work on
+        Assert.True(CBool(Funcoes.GetMethod("SelecionaCarregaConfig").Invoke(Nothing, Nothing)))
+        Assert.True(ComCLS().ConfiguracaoMrCHEF(True, False))
+        ClasseFuncoesGerais.ConfigLoja = Loja
+    End Sub
+
+    ' J-019-3: Banco de Dados › Zerar Estoque zeroes the store's stock
+    <Fact>
+    Public Sub ZerarEstoqueZeraALoja()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Loja] = " & Loja & "; " &
+                          "INSERT INTO [Estoque] ([Loja], [Código Produto], [Nome Produto], [Quantidade Estoque]) VALUES (" & Loja & ", 990001, 'TESTE A', 12), (" & Loja & ", 990002, 'TESTE B', -3.5)")
+        Using tela = NovaTela()
+            Dim mensagens = Respondendo(Sub() Assert.True(CBool(Chama(tela, "ZeraEstoque"))))
+            Assert.Contains(mensagens, Function(m) m.Contains("Estoque zerado com sucesso"))
+        End Using
+        Dim linhas = Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque] WHERE [Loja] = " & Loja)
+        Assert.Equal(2, linhas.Rows.Count)
+        Assert.All(linhas.Rows.Cast(Of DataRow), Sub(l) Assert.Equal(0D, CDec(l(0))))
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Loja] = " & Loja)
+    End Sub
+
+    ' J-019-20: Importar › Excel › Produtos › Importar Planilha reads the [Estoque] sheet through
+    ' Excel; a row it refuses (no product name) rolls the whole import back, so the
+    ' products it deleted at the start are still there (the import replaces every product, group
+    ' and unit, so it runs on the DRAVEDEX copy of the schema)
+    <Fact>
+    Public Sub PlanilhaComLinhaRecusadaDesfazAImportacao()
+        Consulta("DRAVEDEX", "DELETE FROM [Estoque] WHERE [Código Produto] = 990199; INSERT INTO [Estoque] ([Loja], [Código Produto], [Nome Produto]) VALUES (" & Loja & ", 990199, 'JA CADASTRADO')")
+        Dim arquivo = Path.Combine(Ambiente.Pasta, "Planilha Estoque.xlsx")
+        Planilha(arquivo, {"Código Produto", "Nome Produto", "Unidade", "Grupo", "SubGrupo", "Preço", "Local", "Tributo", "Imposto", "Loja"},
+                 {"990101", "", "UN", "GRUPO PLANILHA", "SUB PLANILHA", "12,5", "COZINHA", "T", "7", Loja})
+        Dim servidor = Config.ConexaoDados
+        Config.ConexaoDados = servidor.Replace("database=MISTERCHEFNET", "database=DRAVEDEX")
+        Try
+            Using tela = NovaTela()
+                Dim importou As Boolean = True
+                Dim mensagens = Respondendo(Sub() importou = CBool(Chama(tela, "ImportaPlanilha", arquivo)))
+                Assert.False(importou)
+                Assert.Contains(mensagens, Function(m) m.Contains("[Nome Produto] não pode ser vazio") AndAlso m.Contains("B2"))
+            End Using
+            Assert.Equal("JA CADASTRADO", CStr(Consulta("DRAVEDEX", "SELECT [Nome Produto] FROM [Estoque] WHERE [Código Produto] = 990199").Rows(0)(0)).Trim())
+        Finally
+            Config.ConexaoDados = servidor
+            Consulta("DRAVEDEX", "DELETE FROM [Estoque] WHERE [Código Produto] = 990199")
+        End Try
+    End Sub
+
+    ' J-019-20: a workbook without the [Estoque] sheet is refused before anything is imported
+    <Fact>
+    Public Sub PlanilhaSemAbaEstoqueRecusada()
+        Dim arquivo = Path.Combine(Ambiente.Pasta, "Outra.xlsx")
+        Planilha(arquivo, {"Código Produto"}, {"1"}, "Plan1")
+        Dim servidor = Config.ConexaoDados
+        Config.ConexaoDados = servidor.Replace("database=MISTERCHEFNET", "database=DRAVEDEX")
+        Try
+            Using tela = NovaTela()
+                Dim mensagens = Respondendo(Sub() Assert.False(CBool(Chama(tela, "ImportaPlanilha", arquivo))))
+                Assert.Contains(mensagens, Function(m) m.Contains("planilha [Estoque]"))
+            End Using
+        Finally
+            Config.ConexaoDados = servidor
+        End Try
+    End Sub
+
+    ' J-019-21: Úteis › Encerra Aplicativos ends the processes of the named program
+    <Fact>
+    Public Sub EncerraAplicativosFechaOProcesso()
+        ' a program of the tests' own name, so that no other process of the machine is ended
+        Dim programa = Path.Combine(Ambiente.Pasta, "ferram_teste")
+        File.Copy("/bin/sleep", programa, True)
+        Executa("chmod", "+x """ & programa & """")
+        Using processo = Process.Start(New ProcessStartInfo(programa, "60") With {.UseShellExecute = False})
+            Using tela = NovaTela()
+                Assert.True(CBool(Chama(tela, "FechaAplicativos", "ferram_teste", "")))
+            End Using
+            Assert.True(processo.WaitForExit(5000))
+        End Using
+    End Sub
+
+    ' J-019-21: Telas › Produtos › Bloquear / Desbloquear set the product screen's lock flag
+    <Fact>
+    Public Sub BloqueioDaTelaDeProdutos()
+        Using tela = NovaTela()
+            Respondendo(Sub() Item(tela, "btnMenuTelaProdutosBloquear").PerformClick())
+            Assert.True(CBool(Ambiente.Consulta("SELECT [Bloqueia Produto] FROM [Configurações Controles]").Rows(0)(0)))
+            Respondendo(Sub() Item(tela, "btnMenuTelaProdutosDesbloquear").PerformClick())
+            Assert.False(CBool(Ambiente.Consulta("SELECT [Bloqueia Produto] FROM [Configurações Controles]").Rows(0)(0)))
+        End Using
+    End Sub
+
+    ' J-019-10: Ajustar Produtos Peltebex gives the store's products the Peltebex tax set for it
+    <Fact>
+    Public Sub ProdutosPeltebexRecebemOImpostoDaLoja()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Loja] = " & Loja & "; DELETE FROM [ConfiguracaoImpostoWelsaren] WHERE [CodigoLoja] = " & Loja & "; " &
+                          "INSERT INTO [Estoque] ([Loja], [Código Produto], [Nome Produto], [Imposto]) VALUES (" & Loja & ", 990201, 'TESTE PELTEBEX', 0); " &
+                          "INSERT INTO [ConfiguracaoImpostoWelsaren] ([Imposto], [CodigoLoja]) VALUES (3.65, " & Loja & ")")
+        Try
+            Using tela = NovaTela()
+                Respondendo(Sub() Assert.True(CBool(Chama(tela, "AjustaProdutoPeltebex"))))
+            End Using
+            Assert.Equal(3.65D, CDec(Ambiente.Consulta("SELECT [Imposto] FROM [Estoque] WHERE [Loja] = " & Loja).Rows(0)(0)))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Loja] = " & Loja & "; DELETE FROM [ConfiguracaoImpostoWelsaren] WHERE [CodigoLoja] = " & Loja)
+        End Try
+    End Sub
+
+    ' J-019-16: the NFC-e keystore generator finds the private key's alias in the A1 certificate
+    <Fact>
+    Public Sub AliasDoCertificadoA1()
+        Dim pfx = Path.Combine(Ambiente.Pasta, "certificado.pfx")
+        Dim chave = Path.Combine(Ambiente.Pasta, "certificado.pem")
+        Executa("openssl", "req -x509 -newkey rsa:2048 -nodes -days 2 -subj /CN=LOJA991 -keyout """ & chave & """ -out """ & chave & """")
+        Executa("openssl", "pkcs12 -export -in """ & chave & """ -name loja991 -passout pass:1234 -out """ & pfx & """")
+        Assert.Equal("loja991", New GeradorJKS().ObterAliasPFX(pfx, "1234"))
+    End Sub
+
+    ' ---------- helpers ----------
+
+    ' the main window as its constructor leaves it after the licence check: its designer only
+    Private Shared Function NovaTela() As Frm_Ferramentas
+        Dim f = CType(FormatterServices.GetUninitializedObject(GetType(Frm_Ferramentas)), Frm_Ferramentas)
+        GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(f, Nothing)
+        GetType(Frm_Ferramentas).GetMethod("InitializeComponent", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing)
+        Return f
+    End Function
+
+    Private Shared Function Chama(ByVal tela As Frm_Ferramentas, ByVal nome As String, ByVal ParamArray argumentos As Object()) As Object
+        Return GetType(Frm_Ferramentas).GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(tela, argumentos)
+    End Function
+
+    Private Shared Function Item(ByVal tela As Frm_Ferramentas, ByVal nome As String) As DevExpress.XtraBars.BarItem
+        Return CType(GetType(Frm_Ferramentas).GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tela), DevExpress.XtraBars.BarItem)
+    End Function
+
+    Private Shared Function ComCLS() As ClasseFuncoesGerais
+        Return CType(Funcoes.GetField("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
+    End Function
+
+    ''' <summary>
+    ''' Runs acao and answers each message box it shows as a user would (Yes, else OK); returns
+    ''' their texts.
+    ''' </summary>
+    Private Shared Function Respondendo(ByVal acao As Action) As List(Of String)
+        Dim textos As New List(Of String)
+        Dim relogio As New Timer With {.Interval = 100}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                         textos.Add(String.Join("|", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
+                                         Dim botoes = f.Controls.OfType(Of Button)().ToList()
+                                         Dim botao = If(botoes.FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes), botoes.FirstOrDefault(Function(b) b.DialogResult = DialogResult.OK))
+                                         If botao IsNot Nothing Then botao.PerformClick() Else f.Close()
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Try
+            acao()
+        Finally
+            relogio.Dispose()
+        End Try
+        Return textos
+    End Function
+
+    Private Shared Function Consulta(ByVal banco As String, ByVal sql As String) As DataTable
+        Dim tabela As New DataTable
+        Using da As New SqlClient.SqlDataAdapter(sql, "data source=localhost;database=" & banco & "; UID=sa; pwd=" & Ambiente.Senha & ";Pooling = false")
+            da.Fill(tabela)
+        End Using
+        Return tabela
+    End Function
+
+    Private Shared Sub Executa(ByVal programa As String, ByVal argumentos As String)
+        Using p = Process.Start(New ProcessStartInfo(programa, argumentos) With {.UseShellExecute = False, .RedirectStandardError = True})
+            p.StandardError.ReadToEnd()
+            p.WaitForExit()
+            Assert.Equal(0, p.ExitCode)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A made-up .xlsx workbook with one sheet: a header row and one row of text cells.
+    ''' </summary>
+    Private Shared Sub Planilha(ByVal arquivo As String, ByVal cabecalho As String(), ByVal linha As String(), Optional ByVal aba As String = "Estoque")
+        Dim celulas = Function(n As Integer, valores As String()) "<row r=""" & n & """>" &
+            String.Concat(valores.Select(Function(v, i) "<c r=""" & ChrW(AscW("A"c) + i) & n & """ t=""inlineStr""><is><t>" & Security.SecurityElement.Escape(v) & "</t></is></c>")) & "</row>"
+        Dim partes As New Dictionary(Of String, String) From {
+            {"[Content_Types].xml", "<?xml version=""1.0"" encoding=""UTF-8""?><Types xmlns=""http://schemas.openxmlformats.org/package/2006/content-types""><Default Extension=""rels"" ContentType=""application/vnd.openxmlformats-package.relationships+xml""/><Default Extension=""xml"" ContentType=""application/xml""/><Override PartName=""/xl/workbook.xml"" ContentType=""application/vnd.openxmlformats-officedocument.spreadsheetml.sheet.main+xml""/><Override PartName=""/xl/worksheets/sheet1.xml"" ContentType=""application/vnd.openxmlformats-officedocument.spreadsheetml.worksheet+xml""/></Types>"},
+            {"_rels/.rels", "<?xml version=""1.0"" encoding=""UTF-8""?><Relationships xmlns=""http://schemas.openxmlformats.org/package/2006/relationships""><Relationship Id=""rId1"" Type=""http://schemas.openxmlformats.org/officeDocument/2006/relationships/officeDocument"" Target=""xl/workbook.xml""/></Relationships>"},
+            {"xl/workbook.xml", "<?xml version=""1.0"" encoding=""UTF-8""?><workbook xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main"" xmlns:r=""http://schemas.openxmlformats.org/officeDocument/2006/relationships""><sheets><sheet name=""" & aba & """ sheetId=""1"" r:id=""rId1""/></sheets></workbook>"},
+            {"xl/_rels/workbook.xml.rels", "<?xml version=""1.0"" encoding=""UTF-8""?><Relationships xmlns=""http://schemas.openxmlformats.org/package/2006/relationships""><Relationship Id=""rId1"" Type=""http://schemas.openxmlformats.org/officeDocument/2006/relationships/worksheet"" Target=""worksheets/sheet1.xml""/></Relationships>"},
+            {"xl/worksheets/sheet1.xml", "<?xml version=""1.0"" encoding=""UTF-8""?><worksheet xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main""><sheetData>" & celulas(1, cabecalho) & celulas(2, linha) & "</sheetData></worksheet>"}}
+        File.Delete(arquivo)
+        Using zip = ZipFile.Open(arquivo, ZipArchiveMode.Create)
+            For Each parte In partes
+                Using escritor As New StreamWriter(zip.CreateEntry(parte.Key).Open())
+                    escritor.Write(parte.Value)
+                End Using
+            Next
+        End Using
+    End Sub
+
+End Class
