@@ -133,6 +133,60 @@ Public Class FerramentasTests
         Assert.Equal("loja991", New GeradorJKS().ObterAliasPFX(pfx, "1234"))
     End Sub
 
+    ' J-019-19: ECF › Checar Venda Bruta › Ativar / Desativar switch the gross-sales check
+    <Fact>
+    Public Sub ChecagemDeVendaBrutaLigaEDesliga()
+        Dim antes = Ambiente.Consulta("SELECT [Checar Venda Bruta] FROM [Configurações Periféricos]").Rows(0)(0)
+        Try
+            Using tela = NovaTela()
+                Respondendo(Sub() Item(tela, "btnMenuECFVBAtivar").PerformClick())
+                Assert.True(CBool(Ambiente.Consulta("SELECT [Checar Venda Bruta] FROM [Configurações Periféricos]").Rows(0)(0)))
+                Respondendo(Sub() Item(tela, "btnMenuECFVBDesativar").PerformClick())
+                Assert.False(CBool(Ambiente.Consulta("SELECT [Checar Venda Bruta] FROM [Configurações Periféricos]").Rows(0)(0)))
+            End Using
+        Finally
+            If Not IsDBNull(antes) Then Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [Checar Venda Bruta] = " & If(CBool(antes), 1, 0))
+        End Try
+    End Sub
+
+    ' J-019-4: Banco de Dados › Zerar Controle de Abertura empties the till-opening control (on the
+    ' DRAVEDEX copy, as it clears the whole table)
+    <Fact>
+    Public Sub ZerarControleDeAbertura()
+        Consulta("DRAVEDEX", "INSERT INTO [Abertura Controle] DEFAULT VALUES")
+        Dim local = Config.ConexaoDadosLocal
+        Config.ConexaoDadosLocal = local.Replace("database=MISTERCHEFNET", "database=DRAVEDEX")
+        Try
+            Using tela = NovaTela()
+                Dim mensagens = Respondendo(Sub() Item(tela, "btnMenuZerarControleAbertura").PerformClick())
+                Assert.Contains(mensagens, Function(m) m.Contains("Controle de abertura de caixa zerado"))
+            End Using
+            Assert.Equal(0, CInt(Consulta("DRAVEDEX", "SELECT COUNT(*) FROM [Abertura Controle]").Rows(0)(0)))
+        Finally
+            Config.ConexaoDadosLocal = local
+        End Try
+    End Sub
+
+    ' J-019-17: NFC-e › Alterar Ambiente writes the chosen settings into FiscalManager's
+    ' properties (changing the line it has, adding the one it lacks) and marks the NFC-e
+    ' environment as homologation in [NFe]
+    <Fact>
+    Public Sub AmbienteDoFiscalManagerAlterado()
+        Dim arquivo = Path.Combine(Ambiente.Pasta, "C:/NFCE/app/fiscalManager.properties")
+        Directory.CreateDirectory(Path.GetDirectoryName(arquivo))
+        File.WriteAllLines(arquivo, {"# FiscalManager", "NFCE_AMBIENTE=1", "UF=SP"})
+        Dim antes = Ambiente.Consulta("SELECT [Homologacao_NFCe] FROM [NFe]").Rows(0)(0)
+        Try
+            Respondendo(Sub() HelperConfigFM.AlterarConfiguracoes(New List(Of ConfiguracaoAmbienteNFCe) From {
+                New ConfiguracaoAmbienteNFCe With {.Configuracao = "NFCE_AMBIENTE", .Valor = "2"},
+                New ConfiguracaoAmbienteNFCe With {.Configuracao = "NFCE_URL", .Valor = "http://localhost:9010"}}))
+            Assert.Equal({"# FiscalManager", "NFCE_AMBIENTE=2", "UF=SP", "NFCE_URL=http://localhost:9010"}, File.ReadAllLines(arquivo))
+            Assert.True(CBool(Ambiente.Consulta("SELECT [Homologacao_NFCe] FROM [NFe]").Rows(0)(0)))
+        Finally
+            Ambiente.Consulta("UPDATE [NFe] SET [Homologacao_NFCe] = " & If(IsDBNull(antes), "NULL", If(CBool(antes), "1", "0")))
+        End Try
+    End Sub
+
     ' ---------- helpers ----------
 
     ' the main window as its constructor leaves it after the licence check: its designer only
@@ -166,7 +220,7 @@ Public Class FerramentasTests
                                      For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
                                          textos.Add(String.Join("|", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
                                          Dim botoes = f.Controls.OfType(Of Button)().ToList()
-                                         Dim botao = If(botoes.FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes), botoes.FirstOrDefault(Function(b) b.DialogResult = DialogResult.OK))
+                                         Dim botao = If(botoes.FirstOrDefault(Function(b) {"Yes", "Sim"}.Contains(b.Text.Replace("&", ""))), botoes.FirstOrDefault(Function(b) b.Text.Replace("&", "") = "OK"))
                                          If botao IsNot Nothing Then botao.PerformClick() Else f.Close()
                                      Next
                                  End Sub
