@@ -187,6 +187,24 @@ Public Class FerramentasTests
         End Try
     End Sub
 
+    ' J-019-9: Vincula Planos de Contas links the account a product names second to the one it
+    ' names first
+    <Fact>
+    Public Sub PlanosDeContasVinculados()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Loja] = " & Loja & "; DELETE FROM [Plano de Contas] WHERE [Nome Conta] IN ('CONTA A 991', 'CONTA B 991'); " &
+                          "INSERT INTO [Estoque] ([Loja], [Código Produto], [Nome Produto], [Plano de Contas], [Plano de Contas2]) VALUES (" & Loja & ", 990301, 'TESTE PLANO', 'CONTA A 991', 'CONTA B 991'); " &
+                          "INSERT INTO [Plano de Contas] ([Nome Conta], [Código Conta]) VALUES ('CONTA A 991', 99101), ('CONTA B 991', 99102)")
+        Try
+            Using tela = NovaTela()
+                Dim mensagens = Respondendo(Sub() Item(tela, "btnMenuDefine_vinculo_Plano_Contas").PerformClick())
+                Assert.Contains(mensagens, Function(m) m.Contains("Plano de contas vinculado com sucesso"))
+            End Using
+            Assert.Equal(99101D, CDec(Ambiente.Consulta("SELECT [Plano 1] FROM [Plano de Contas] WHERE [Nome Conta] = 'CONTA B 991'").Rows(0)(0)))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Loja] = " & Loja & "; DELETE FROM [Plano de Contas] WHERE [Nome Conta] IN ('CONTA A 991', 'CONTA B 991')")
+        End Try
+    End Sub
+
     ' ---------- helpers ----------
 
     ' the main window as its constructor leaves it after the licence check: its designer only
