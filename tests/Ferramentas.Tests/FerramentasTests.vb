@@ -205,6 +205,35 @@ Public Class FerramentasTests
         End Try
     End Sub
 
+    ' J-019-6: Alterar Taxa de Entrega gives every client the fee typed in the value screen (on the
+    ' DRAVEDEX copy, as it changes every client)
+    <Fact>
+    Public Sub TaxaDeEntregaDeTodosOsClientes()
+        Consulta("DRAVEDEX", "DELETE FROM [Clientes] WHERE [Código Cliente] = 990401; INSERT INTO [Clientes] ([Código Cliente], [Nome], [Taxa Entrega]) VALUES (990401, 'CLIENTE TAXA', 2)")
+        Dim servidor = Config.ConexaoDados
+        Config.ConexaoDados = servidor.Replace("database=MISTERCHEFNET", "database=DRAVEDEX")
+        ' the value screen, as a user types the fee and continues
+        Dim relogio As New Timer With {.Interval = 100}
+        AddHandler relogio.Tick, Sub()
+                                     For Each valor In Application.OpenForms.OfType(Of FRM_Valor)().ToList()
+                                         CType(GetType(FRM_Valor).GetProperty("txtValor", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(valor), Control).Text = "7,50"
+                                         CType(GetType(FRM_Valor).GetProperty("btnMenuContinuar", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(valor), DevExpress.XtraBars.BarItem).PerformClick()
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Try
+            Using tela = NovaTela()
+                Dim mensagens = Respondendo(Sub() Item(tela, "btnMenuManutencaoAlterarTaxaEntrega").PerformClick())
+                Assert.Contains(mensagens, Function(m) m.Contains("Operação realizada com sucesso"))
+            End Using
+            Assert.Equal(7.5D, CDec(Consulta("DRAVEDEX", "SELECT [Taxa Entrega] FROM [Clientes] WHERE [Código Cliente] = 990401").Rows(0)(0)))
+        Finally
+            relogio.Dispose()
+            Config.ConexaoDados = servidor
+            Consulta("DRAVEDEX", "DELETE FROM [Clientes] WHERE [Código Cliente] = 990401")
+        End Try
+    End Sub
+
     ' ---------- helpers ----------
 
     ' the main window as its constructor leaves it after the licence check: its designer only
