@@ -1120,8 +1120,8 @@ CREATE TABLE [ConfiguracaoDadosFiscaisCNFM] (
 )
 GO
 CREATE TABLE [ConfiguracaoImpostoWelsaren] (
-[Imposto] decimal(18,4) NULL DEFAULT 0,
-[CodigoLoja] int NULL DEFAULT 0
+[CodigoLoja] int NULL DEFAULT 0,
+[Imposto] decimal(18,4) NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Configurações Balcao] (

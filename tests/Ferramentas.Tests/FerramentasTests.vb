@@ -234,6 +234,25 @@ Public Class FerramentasTests
         End Try
     End Sub
 
+    ' J-019-15: Peltebex › Configurar Imposto records the tax of the chosen store
+    <Fact>
+    Public Sub ImpostoPeltebexDaLojaGravado()
+        Ambiente.Consulta("DELETE FROM [ConfiguracaoImpostoWelsaren] WHERE [CodigoLoja] = " & Loja & "; DELETE FROM [Lojas] WHERE [Código Loja] = " & Loja & "; " &
+                          "INSERT INTO [Lojas] ([Código Loja], [NOME LOJA]) VALUES (" & Loja & ", 'LOJA TESTE')")
+        Try
+            Using tela As New Frm_CadastroImposto
+                tela.Show()
+                Dim cboLoja = CType(GetType(Frm_CadastroImposto).GetProperty("cboLoja", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tela), ComboBox)
+                cboLoja.SelectedValue = CInt(Loja)
+                CType(GetType(Frm_CadastroImposto).GetProperty("txtImposto", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tela), Control).Text = "4,25"
+                Respondendo(Sub() CType(GetType(Frm_CadastroImposto).GetProperty("btnMenuGravar", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tela), DevExpress.XtraBars.BarItem).PerformClick())
+            End Using
+            Assert.Equal(4.25D, CDec(Ambiente.Consulta("SELECT [Imposto] FROM [ConfiguracaoImpostoWelsaren] WHERE [CodigoLoja] = " & Loja).Rows(0)(0)))
+        Finally
+            Ambiente.Consulta("DELETE FROM [ConfiguracaoImpostoWelsaren] WHERE [CodigoLoja] = " & Loja & "; DELETE FROM [Lojas] WHERE [Código Loja] = " & Loja)
+        End Try
+    End Sub
+
     ' ---------- helpers ----------
 
     ' the main window as its constructor leaves it after the licence check: its designer only
