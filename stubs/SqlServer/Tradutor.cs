@@ -173,6 +173,8 @@ class Tradutor : TSqlFragmentVisitor
 
     public override void Visit(UpdateSpecification u)
     {
+        foreach (var c in u.SetClauses.OfType<AssignmentSetClause>().Where(c => c.Column != null))
+            TextoBit(c.NewValue, () => TipoMariaColuna(c.Column));
         Regra(u, () =>
         {
             var sb = new StringBuilder("UPDATE ");
@@ -225,6 +227,20 @@ class Tradutor : TSqlFragmentVisitor
         if (i.InsertSource is ExecuteInsertSource) return;
         if (i.InsertSource is ValuesInsertSource { IsDefaultValues: true }) { Regra(i, () => "INSERT INTO " + T(i.Target) + " () VALUES ()"); return; }
         Regra(i, () => "INSERT INTO " + T(i.Target) + (i.Columns.Count > 0 ? " (" + string.Join(", ", i.Columns.Select(T)) + ")" : "") + " " + T(i.InsertSource));
+        if (i.Target is NamedTableReference alvo && i.InsertSource is ValuesInsertSource v)
+            foreach (var linha in v.RowValues)
+                for (int n = 0; n < Math.Min(linha.ColumnValues.Count, i.Columns.Count); n++)
+                {
+                    string col = i.Columns[n].MultiPartIdentifier.Identifiers[^1].Value;
+                    TextoBit(linha.ColumnValues[n], () => ex.Colunas(alvo.SchemaObject.BaseIdentifier.Value).TryGetValue(col, out var t) ? t : "");
+                }
+    }
+
+    /// <summary>SQL Server converts the strings 'TRUE' and 'FALSE' written to a bit column to 1 and 0; MariaDB refuses them.</summary>
+    void TextoBit(ScalarExpression valor, Func<string> tipoColuna)
+    {
+        if (valor is StringLiteral s && s.Value.Trim() is var x && (x.Equals("true", StringComparison.OrdinalIgnoreCase) || x.Equals("false", StringComparison.OrdinalIgnoreCase)))
+            Regra(s, () => tipoColuna() is "tinyint(1)" or "bit(1)" ? (x.Equals("true", StringComparison.OrdinalIgnoreCase) ? "1" : "0") : L(s.Value));
     }
 
     // ---------- expressions ----------
