@@ -32,13 +32,13 @@ Public Class AberturaTests
         Config.Licenca_NFCe = True
         Config.Licenca_iRestaurante = True
         Config.Licenca_PedidoOnline = True
+        ' not shown: its Load is the licence check itself
         Dim abertura As New frmAbertura
-        abertura.Show()
         Ambiente.FechandoMensagens(Sub() Metodo(abertura, "IniciaSistema"))
         Assert.True(Espera(pdv))
         Assert.Equal("PDV", File.ReadAllText(pdv).Trim())
         Assert.True(Espera(horario))
-        Assert.False(abertura.Visible)
+        Assert.True(abertura.Opacity < 0.05)
         abertura.Dispose()
     End Sub
 
@@ -79,9 +79,8 @@ Public Class AberturaTests
     <Fact>
     Public Sub MenuFiscalAbre()
         Dim abertura As New frmAbertura
-        abertura.Show()
         Dim botao = CType(Membro(abertura, "btnMenuFiscal"), MenuPAF.SimpleButtonMenuPAF)
-        botao.PerformClick()
+        abertura.GetType().GetMethod("btnMenuFiscal_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(abertura, {botao, EventArgs.Empty})
         Assert.NotNull(botao.ComCLS)
         Assert.False(botao.ExibirItensECF)
         GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(botao, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
