@@ -61,3 +61,10 @@ CREATE PROCEDURE [Coletores_Update]
 AS
 UPDATE [Coletores] SET [Código Garçom] = @txt, [Hora] = @ToLongTimeString, [Nome Garçom] = @Coletor, [Setor] = @Loja, [GUID] = @GUID, [Data] = @ToShortDateString, [Pocket] = @p8, [X64] = @p9 WHERE [Coletor] = @Crt
 GO
+-- a sold item's happy-hour entry goes with it when the item is deleted (ProdutoDelete)
+CREATE PROCEDURE [ItensHappyHour_Delete]
+@Mesa int = NULL,
+@Contador int = NULL
+AS
+DELETE FROM [itenshappyhour] WHERE [MESA] = @Mesa AND [ContadorUnico] = @Contador
+GO

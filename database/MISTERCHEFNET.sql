@@ -1285,6 +1285,7 @@ CREATE TABLE [Configurações Compras] (
 )
 GO
 CREATE TABLE [Configurações Conta] (
+[ImprimeHoraConferenciaProduto] bit NULL DEFAULT 0,
 [Alertar Repique Dinheiro] varchar(100) NULL,
 [Asterisco Recebe] varchar(100) NULL,
 [Contra Vale Obrigatório] varchar(100) NULL,
@@ -4019,6 +4020,7 @@ CREATE TABLE [Motivos Pontos Franquia] (
 GO
 CREATE TABLE [Movimentação] (
 [MESA] int NULL,
+[Nome Cliente] varchar(100) NULL,
 [Nº Cupom Entrega] int NULL,
 [Nº Cupom Entrega central] int NULL,
 [PagamentoAlteradoCentralEntrega] bit NULL DEFAULT 0,
@@ -5926,6 +5928,9 @@ CONSTRAINT [PK_Unidades] PRIMARY KEY ([id])
 GO
 CREATE TABLE [Vendas Especiais] (
 [Mesa] int NULL,
+[Terminal] int NULL,
+[ContadorUnicoMovimentacao] int NULL,
+[Quantidade] decimal(18,4) NULL,
 [Cupom Entrega] varchar(100) NULL,
 [Cupom Balcão] varchar(100) NULL,
 [Encerrado] bit NULL DEFAULT 0,

@@ -1651,7 +1651,7 @@ MesmoCliente:
                 End If
 
                 '' Marca o pedido como capturado
-                If Not QueryExecuteBD("", "UPDATE [Movimentação] SET [Capturado] = 1 WHERE [Nº Cupom Entrega] = " & C_numCampo(CupomNumero, False) & " AND [Capturado] = 0 AND [Encerrado] = 1") Then
+                If Not QueryExecuteBD("", "UPDATE [Movimentação] SET [Capturado] = 1 WHERE [Nº Cupom Entrega] = " & C_numCampo(CupomNumero, False) & " AND [Capturado] = 0 AND [Encerrado] = 1", True) Then
                     Return False
                 End If
 
@@ -1707,7 +1707,7 @@ MesmoCliente:
                 If CupomNumero <> "" Then
                     ' This reset has no Capturado or Encerrado condition. Every row of the central
                     ' cupom goes back to 0, including rows an earlier pass marked.
-                    QueryExecuteBD("", "UPDATE [Movimentação] SET [Capturado] = 0 WHERE [Nº Cupom Entrega] = " & C_numCampo(CupomNumero, False))      '' Nao foi gravado o Pedido
+                    QueryExecuteBD("", "UPDATE [Movimentação] SET [Capturado] = 0 WHERE [Nº Cupom Entrega] = " & C_numCampo(CupomNumero, False), True)      '' Nao foi gravado o Pedido
                 End If
 
                 If ComCLS.CupomEntrega <> "" Then
@@ -1989,7 +1989,7 @@ MesmoCliente:
 
                     '' Replica todas as informações  para a movimentação da loja gerencia
                     'Ordenar a deleção - apagando da local
-                    If Not QueryExecuteBD("", FrmQuery(10)) Then
+                    If Not QueryExecuteBD("", FrmQuery(10), True) Then
                         Return False
                     End If
 

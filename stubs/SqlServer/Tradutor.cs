@@ -69,7 +69,10 @@ class Tradutor : TSqlFragmentVisitor
                 case TSqlTokenType.SingleLineComment: case TSqlTokenType.MultilineComment: sb.Append(' '); break;
                 case TSqlTokenType.QuotedIdentifier: sb.Append(Q(t.Text.Substring(1, t.Text.Length - 2).Replace("]]", "]").Replace("\"\"", "\""))); break;
                 case TSqlTokenType.Variable: sb.Append(Var(t.Text)); break;
-                default: sb.Append(t.Text); break;
+                default:
+                    // T-SQL reads a number and the word after it as two tokens (WHERE x = 1ORDER BY): MariaDB needs the space
+                    if (sb.Length > 0 && char.IsDigit(sb[^1]) && t.Text.Length > 0 && char.IsLetter(t.Text[0])) sb.Append(' ');
+                    sb.Append(t.Text); break;
             }
         }
         return sb.ToString();

@@ -1,0 +1,91 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.Serialization
+Imports ClassesMisterChefNet
+Imports ClassesMisterChefNet.Configuracoes
+Imports Xunit
+
+''' <summary>
+''' The store side of the delivery centre (FRM_Principal's capture pass): new orders are read from
+''' the central database through its web service (the Servico2 stand-in, stubs/Servico2, at the
+''' address misterchefnet.ini [Webservice] URL names), here the stand-in's SELLERIONET database,
+''' and sold on the store's delivery table. The form is made as its constructor leaves it after
+''' the licence check, the operator's sign-in and the cash check (terminal 5 + 100, table -105).
+''' </summary>
+Public Class CapturaTests
+    Private Const Central As String = "SELLERIONET"
+    Private Const Cupom As Integer = 92671
+    Private Const Produto As Integer = 9301
+    Private Shared servico As Net.HttpListener
+
+    Public Sub New()
+        Ambiente.Prepara()
+        If servico Is Nothing Then
+            servico = Global.Servico2.Servico.Iniciar("http://127.0.0.1:8732/misterchefnetwebservice/", "localhost", Central, "1", "4321")
+            File.AppendAllLines(Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Misterchefnet.ini"), {"[Webservice]", "URL=http://127.0.0.1:8732/misterchefnetwebservice/Servico2.asmx"})
+        End If
+    End Sub
+
+    Private Shared Function Central_(ByVal sql As String) As DataTable
+        Dim tabela As New DataTable
+        Using cn As New SqlClient.SqlConnection("data source=localhost;database=" & Central & "; UID=sa; pwd=;Pooling = false")
+            Using da As New SqlClient.SqlDataAdapter(sql, cn)
+                da.Fill(tabela)
+            End Using
+        End Using
+        Return tabela
+    End Function
+
+    ' the form after its constructor: settings, the operator signed in (his code and password
+    ' are the web service's user), terminal 105 and its delivery table
+    Private Shared Function Principal() As Central_de_Entrega.FRM_Principal
+        Dim modulo = GetType(Central_de_Entrega.FRM_Principal).Assembly.GetType("Central_de_Entrega.Modulo")
+        Dim comCls = CType(modulo.GetField("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
+        Assert.True(comCls.ConfiguracaoMrCHEF(True, False))
+        Config.ConfigUserWEB = "1"
+        Config.ConfigSenhaWEB = "4321"
+        Config.ConfigLojaWEB = ClasseFuncoesGerais.ConfigLoja
+        Config.TerminalNumero = "105"
+        Dim tela = CType(FormatterServices.GetUninitializedObject(GetType(Central_de_Entrega.FRM_Principal)), Central_de_Entrega.FRM_Principal)
+        GetType(Central_de_Entrega.FRM_Principal).BaseType.GetConstructor(Type.EmptyTypes).Invoke(tela, Nothing)
+        GetType(Central_de_Entrega.FRM_Principal).GetMethod("InitializeComponent", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, Nothing)
+        GetType(Central_de_Entrega.FRM_Principal).GetField("NumeroMesa", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(tela, "-105")
+        Return tela
+    End Function
+
+    ' the licence check: a licence record that is not this machine's is refused
+    <Fact>
+    Public Sub LicencaDeOutraMaquinaRecusada()
+        Dim modulo = GetType(Central_de_Entrega.FRM_Principal).Assembly.GetType("Central_de_Entrega.Modulo")
+        Dim aceita As Boolean = True
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() aceita = CBool(modulo.GetMethod("AtribuiLicenca").Invoke(Nothing, {New String(" "c, 2000), Nothing})))
+        Assert.False(aceita)
+        Assert.Contains(mensagens, Function(m) m.Contains("chave de segurança 1"))
+    End Sub
+
+    ' J-067-1 (the issue's check): the capture pass's first step reads the orders waiting at the
+    ' central for this store through the central's web service; a seeded order is among them
+    ' with its item, and an order already captured is not
+    <Fact>
+    Public Sub PedidoDaCentralLidoPeloServico()
+        Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] IN (" & Cupom & ", " & Cupom + 1 & ")")
+        Central_("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros]) VALUES " &
+                 "(-1, " & Cupom & ", " & Produto & ", 'PIZZA ENTREGA', 1, 42.5, 'ENTREGA ABERTA', 0, 1, 1, " & Cupom & ", 1, 1), " &
+                 "(-1, " & Cupom + 1 & ", " & Produto & ", 'PIZZA ENTREGA', 2, 42.5, 'ENTREGA ABERTA', 1, 1, 1, " & Cupom & ", 1, 1)")
+        Dim tela = Principal()
+        Try
+            Dim tipo = GetType(Central_de_Entrega.FRM_Principal)
+            Dim consulta = CStr(tipo.GetMethod("FrmQuery", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, {1}))
+            Dim argumentos As Object() = {Nothing, "", consulta, True}
+            Assert.True(CBool(tipo.GetMethod("RetornaConsulta", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, argumentos)))
+            Dim pedidos = CType(argumentos(0), DataSet).Tables(0).Select("[Nº Cupom Entrega] IN (" & Cupom & ", " & Cupom + 1 & ")")
+            Assert.Equal(1, pedidos.Length)
+            Assert.Equal(Cupom, CInt(pedidos(0)("Nº Cupom Entrega")))
+            Assert.Equal(Produto, CInt(pedidos(0)("Código Produto")))
+            Assert.Equal("PIZZA ENTREGA", CStr(pedidos(0)("Nome Produto")))
+        Finally
+            tela.Dispose()
+            Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] IN (" & Cupom & ", " & Cupom + 1 & ")")
+        End Try
+    End Sub
+End Class
