@@ -68,3 +68,18 @@ CREATE PROCEDURE [ItensHappyHour_Delete]
 AS
 DELETE FROM [itenshappyhour] WHERE [MESA] = @Mesa AND [ContadorUnico] = @Contador
 GO
+-- a delivery order leaves with its delivery person (073's "SAIDA ENTREGADORES") and comes back
+-- (ClasseFuncoesGerais.EntradaEntregador)
+CREATE PROCEDURE [Saida_Entregador]
+@Pedido int = NULL,
+@Entregador varchar(100) = NULL,
+@Hora datetime = NULL
+AS
+UPDATE [Movimentação] SET [Nome Funcionário] = @Entregador, [Hora Retorno] = NULL WHERE [Nº Cupom Entrega] = @Pedido
+GO
+CREATE PROCEDURE [Entrada_Entregador]
+@Pedido int = NULL,
+@Hora datetime = NULL
+AS
+UPDATE [Movimentação] SET [Hora Retorno] = @Hora WHERE [Nº Cupom Entrega] = @Pedido
+GO

@@ -84,7 +84,7 @@ Module FuncoesColleter
             If ComCLS.StatusNumeroDelete(ClassesSelleRioNet.Configuracoes.Config.ConexaoDados, "0", i, ComCLS.FrmVenda, False, False) = False Then
                 Return False
             End If
-            If ClassesSelleRioNet.Pdv.Pdv.ProdutoCanceloF8("0", i) = False Then
+            If ClassesSelleRioNet.Pdv.Pdv.ProdutoCanceloF8("0", i, ComCLS) = False Then
                 Return False
             End If
             IniciaTerminalColleter(Lista, i, 1, 2)

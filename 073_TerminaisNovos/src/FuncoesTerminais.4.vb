@@ -24,7 +24,7 @@ Partial Module FuncoesTerminais
                 ' delivery order, not a table.
                 If Guarda1 = "SAIDA ENTREGADORES" Then GoTo Entregas
                 If Mid(TextoDigitado, 1, 1) = vbNullChar Then
-                    EnviaInputTerminal(0, Lista, 0, 2, Hub, terminal, 1, 1, 1, FrmVenda & ":", 1, DigitoMaximoMesaArz, "01" & Config_Fechamento & Config_Transferencia & "1", 0, 0, 1)
+                    EnviaInputTerminal(0, Lista, 0, 2, Hub, terminal, 1, 1, 1, ComCLS.FrmVenda & ":", 1, DigitoMaximoMesaArz, "01" & Config_Fechamento & Config_Transferencia & "1", 0, 0, 1)
                     Exit Function
                 End If
                 ' Val gives 0 for non-numeric text, so letters are rejected here along with zero
@@ -33,7 +33,7 @@ Partial Module FuncoesTerminais
                     ' Error texts are padded to 16 characters so they fill the first display line
                     ' before the carriage return.
                     MensagemErro = "ZERO NAO ACEITO "
-                    EnviaInputTerminal(1, Lista, 0, 2, Hub, terminal, 1, 2, 1, MensagemErro & vbCr & FrmVenda & ":", 1, DigitoMaximoMesaArz, "01" & Config_Fechamento & Config_Transferencia & "1", 0, 0, 1)
+                    EnviaInputTerminal(1, Lista, 0, 2, Hub, terminal, 1, 2, 1, MensagemErro & vbCr & ComCLS.FrmVenda & ":", 1, DigitoMaximoMesaArz, "01" & Config_Fechamento & Config_Transferencia & "1", 0, 0, 1)
                     Exit Function
                 End If
                 ' se tiver com a conta fechada
@@ -41,12 +41,12 @@ Partial Module FuncoesTerminais
                     ' Clearing the terminal state here means the next entry starts from a fresh
                     ' table prompt.
                     LimpaTudo(Lista, terminal)
-                    EnviaInputTerminal(1, Lista, 0, 2, Hub, terminal, 1, 2, 1, "Conta Fechada ! " & vbCr & FrmVenda & ":", 1, DigitoMaximoMesaArz, "01" & Config_Fechamento & Config_Transferencia & "1", 0, 0, 1)
+                    EnviaInputTerminal(1, Lista, 0, 2, Hub, terminal, 1, 2, 1, "Conta Fechada ! " & vbCr & ComCLS.FrmVenda & ":", 1, DigitoMaximoMesaArz, "01" & Config_Fechamento & Config_Transferencia & "1", 0, 0, 1)
                     Exit Function
                 End If
                 If ProcuraMesa(TextoDigitado, True) = False Then
                     LimpaTudo(Lista, terminal)
-                    EnviaInputTerminal(1, Lista, 0, 2, Hub, terminal, 1, 2, 1, "Sem movimento ! " & vbCr & FrmVenda & ":", 1, DigitoMaximoMesaArz, "01" & Config_Fechamento & Config_Transferencia & "1", 0, 0, 1)
+                    EnviaInputTerminal(1, Lista, 0, 2, Hub, terminal, 1, 2, 1, "Sem movimento ! " & vbCr & ComCLS.FrmVenda & ":", 1, DigitoMaximoMesaArz, "01" & Config_Fechamento & Config_Transferencia & "1", 0, 0, 1)
                     Exit Function
                 End If
                 ' The state changes to CONFERÊNCIA before the first item is shown. After that,
@@ -131,13 +131,13 @@ Partial Module FuncoesTerminais
                 ' The key defaults to "1", so the check is printed when the setting is missing.
                 ' Any other value re-shows the table and attendant prompt without printing.
                 If Config.LeDadoArquivoIni("OPERACOES TERMINAL " & CStr(terminal), "Imprime Conferencia", "1", "C:\Ms\Misterchefnet\Terminais.ini") <> "1" Then
-                    Espaco = CompletaDigitoMesaArz - Len(FrmVenda & ":" & Enviado)
-                    EnviaInputTerminal(0, Lista, 0, 2, Hub, terminal, 1, 1, 1, FrmVenda & ":" & Enviado & Space(espaco) & vbCr & "Atend:", 1, 4, "0100" & Config_Solicita_Conferencia, 0, 0, 0, 1)
+                    Espaco = CompletaDigitoMesaArz - Len(ComCLS.FrmVenda & ":" & Enviado)
+                    EnviaInputTerminal(0, Lista, 0, 2, Hub, terminal, 1, 1, 1, ComCLS.FrmVenda & ":" & Enviado & Space(espaco) & vbCr & "Atend:", 1, 4, "0100" & Config_Solicita_Conferencia, 0, 0, 0, 1)
                     Exit Function
                 End If
                 ' A printed check is refused when the state is SC or a fiscal printer is in use.
                 ' The attendant prompt is shown again.
-                If Config.ConfigEstado = "SC" Or comTempECF = True Then
+                If Config.ConfigEstado = "SC" Or ComCLS.comTempECF = True Then
                     EnviaInputTerminal(1, Lista, 1, 2, Hub, terminal, 1, 1, 1, "Nao Permitido ! " & vbCr & "Atend:", 1, 4, "0100" & Config_Solicita_Conferencia, 0, 0, 0)
                     Exit Function
                 End If
@@ -153,13 +153,13 @@ Partial Module FuncoesTerminais
                     Guarda = Trim(CStr(terminal))
                     ' On success and on failure, CancelaTudo resets the terminal, and the next
                     ' prompt asks for a table again.
-                    If Solicita_Conferencia(Enviado, Guarda, FrmVenda) = False Then
+                    If Solicita_Conferencia(Enviado, Guarda, ComCLS.FrmVenda) = False Then
                         CancelaTudo(Lista, terminal)
-                        EnviaInputTerminal(1, Lista, 0, 2, Hub, terminal, 1, 2, 1, "ERRO CONFERENCIA" & vbCr & FrmVenda & ":", 1, DigitoMaximoMesaArz, "01" & Config_Fechamento & Config_Transferencia & "1", 0, 0, 0)
+                        EnviaInputTerminal(1, Lista, 0, 2, Hub, terminal, 1, 2, 1, "ERRO CONFERENCIA" & vbCr & ComCLS.FrmVenda & ":", 1, DigitoMaximoMesaArz, "01" & Config_Fechamento & Config_Transferencia & "1", 0, 0, 0)
                         Exit Function
                     Else
                         CancelaTudo(Lista, terminal)
-                        EnviaInputTerminal(1, Lista, 0, 2, Hub, terminal, 1, 2, 1, "CONFERENCIA OK! " & vbCr & FrmVenda & ":", 1, DigitoMaximoMesaArz, "01" & Config_Fechamento & Config_Transferencia & "1", 0, 0, 0)
+                        EnviaInputTerminal(1, Lista, 0, 2, Hub, terminal, 1, 2, 1, "CONFERENCIA OK! " & vbCr & ComCLS.FrmVenda & ":", 1, DigitoMaximoMesaArz, "01" & Config_Fechamento & Config_Transferencia & "1", 0, 0, 0)
                     End If
                 End If
             Case "CONFERÊNCIA"
@@ -239,15 +239,15 @@ Entregas:
                 Entrada = Entrada & "," & Converters.crtNumero(CStr(0))
                 Entrada = Entrada & "," & Converters.crtNumero(ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja)
                 Entrada = Entrada & "," & Converters.crtNumero(TextoDigitado)
-                ' Later checks use Retorno1, Retorno5 and Retorno6, which line up with the first,
+                ' Later checks use ComCLS.Retorno1, ComCLS.Retorno5 and ComCLS.Retorno6, which line up with the first,
                 ' fifth and sixth fields requested here: coupon number, departure time and return
                 ' time. A False result and an empty coupon both mean the order was not found.
-                If ProcuraCampoBD15("Nº Cupom Entrega", "Forma Pagamento", "Data Entrega", "Nome Funcionário", "Horário Saída", "Hora Retorno", "", "", "", "", "", "", "", "", "", Config.ConexaoDados, Entrada, False) = False Then
+                If ComCLS.ProcuraCampoBD15("Nº Cupom Entrega", "Forma Pagamento", "Data Entrega", "Nome Funcionário", "Horário Saída", "Hora Retorno", "", "", "", "", "", "", "", "", "", Config.ConexaoDados, Entrada, False) = False Then
                     MensagemErro = "NAO ENCONTRADO  "
                     EnviaInputTerminal(1, Lista, 1, 2, Hub, terminal, 1, 2, 1, MensagemErro & vbCr & "Pedido:", 1, 14, "01001", 0, 0, 1)
                     Exit Function
                 End If
-                If Retorno1 = "" Then
+                If ComCLS.Retorno1 = "" Then
                     MensagemErro = "NAO ENCONTRADO  "
                     EnviaInputTerminal(1, Lista, 1, 2, Hub, terminal, 1, 2, 1, MensagemErro & vbCr & "Pedido:", 1, 14, "01001", 0, 0, 1)
                     Exit Function
@@ -255,20 +255,20 @@ Entregas:
                 ' The checks run in a fixed order. The order must exist, it must have a departure
                 ' time, and it must have no return time yet. Because of this, a return is logged
                 ' only once and only for an order that has left.
-                If Retorno5 = "" Then
+                If ComCLS.Retorno5 = "" Then
                     MensagemErro = "NAO EXPEDIDO !  "
                     EnviaInputTerminal(1, Lista, 1, 2, Hub, terminal, 1, 2, 1, MensagemErro & vbCr & "Pedido:", 1, 14, "01001", 0, 0, 1)
                     Exit Function
                 End If
                 ' A return time that is already filled means the return was logged, so a second
                 ' one is refused.
-                If Retorno6 <> "" Then
+                If ComCLS.Retorno6 <> "" Then
                     MensagemErro = "JA RETORNADO !  "
                     EnviaInputTerminal(1, Lista, 1, 2, Hub, terminal, 1, 2, 1, MensagemErro & vbCr & "Pedido:", 1, 14, "01001", 0, 0, 1)
                     Exit Function
                 End If
                 Enviado = TextoDigitado
-                If EntradaEntregador(Enviado) = False Then
+                If ComCLS.EntradaEntregador(Enviado) = False Then
                     MensagemErro = "ERRO NA ENTRADA "
                     EnviaInputTerminal(1, Lista, 0, 2, Hub, terminal, 1, 2, 1, MensagemErro & vbCr & "Pedido:", 1, 14, "01001", 0, 0, 1)
                     ' Column 3 is cleared after a failed return, so the next order is entered from

@@ -561,7 +561,7 @@ Re_Inicio:
                     'grava os pedidos desta sessao
                     Codigo = LeLista(Lista, Terminal, 2)
 
-                    If EntradaEntregador(Codigo) = False Then
+                    If ComCLS.EntradaEntregador(Codigo) = False Then
 
                         MensagemErro = "ERRO NA SAIDA ! "
                         EnviaInputTerminal(1, Lista, 0, 2, Hub, Terminal, 1, 2, 1, MensagemErro & Chr(13) & "Pedido:", 1, 14, _

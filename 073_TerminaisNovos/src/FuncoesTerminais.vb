@@ -103,7 +103,7 @@ Partial Module FuncoesTerminais
     Public Function CancelaNaoEncerrado(ByVal Lista As Object, ByRef Terminal As Short) As Boolean
         Dim Cartao As String
         Try
-            If Not ClassesMisterChefNet.Pdv.Pdv.ProdutoCanceloF8(CStr(0), CStr(Terminal)) Then
+            If Not ClassesMisterChefNet.Pdv.Pdv.ProdutoCanceloF8(CStr(0), CStr(Terminal), ComCLS) Then
                 Exit Function
             End If
             ' The card is read from row Terminal, column 2, so the list rows must be indexed by
@@ -301,7 +301,7 @@ Partial Module FuncoesTerminais
         Return Item
     End Function
 
-    Public Function EscreveLista(ByRef Lista As ListView, ByRef linha As Short, ByRef coluna As Short, ByRef Conteudo As String, ByRef Icone As Short) As Boolean
+    Public Function EscreveLista(ByRef Lista As ListView, ByRef linha As Short, ByRef coluna As Short, ByRef Conteudo As String, Optional ByRef Icone As Short = 0) As Boolean
         Try
             Dim Item As ListViewItem = GetReadListViewItem(Lista, linha, coluna)
             ' This replaces the subitem rather than editing its text. It relies on the padding
@@ -355,7 +355,7 @@ Partial Module FuncoesTerminais
         Return Nothing
     End Function
 
-    Public Function EnviaInputTerminal(ByVal InverterLinha As Integer, ByVal Lista As Object, ByVal LimparCampo As Integer, ByVal ColunaTela As Integer, ByRef Hub As Short, ByRef terminal As Short, ByRef Limpa As Short, ByRef linha As Short, ByRef coluna As Short, ByRef Texto As String, ByRef tipoinput As Short, ByRef tamanhoinput As Short, ByRef funcoesteclado As String, ByRef funcaoserial As Short, ByRef TorreSerial As Short, ByRef Bips As Short, ByVal Senha As Integer) As Boolean
+    Public Function EnviaInputTerminal(ByVal InverterLinha As Integer, ByVal Lista As Object, ByVal LimparCampo As Integer, ByVal ColunaTela As Integer, ByRef Hub As Short, ByRef terminal As Short, ByRef Limpa As Short, ByRef linha As Short, ByRef coluna As Short, ByRef Texto As String, ByRef tipoinput As Short, ByRef tamanhoinput As Short, ByRef funcoesteclado As String, Optional ByRef funcaoserial As Short = 0, Optional ByRef TorreSerial As Short = 0, Optional ByRef Bips As Short = 0, Optional ByVal Senha As Integer = 0) As Boolean
         Select Case UCase(ConfigModeloTerminal)
             Case "COLLETER"
                 FuncoesColleter.EnviaInputColleter(Hub, terminal, Limpa, linha, coluna, Texto, tipoinput, tamanhoinput, funcoesteclado, funcaoserial, TorreSerial, Bips, Senha)
