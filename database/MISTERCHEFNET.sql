@@ -2715,6 +2715,7 @@ CREATE TABLE [EstadosCv0909] (
 )
 GO
 CREATE TABLE [Estoque] (
+[Desabilitar Acréscimo em Itens Delivery] bit NULL DEFAULT 0,
 [Subgrupo] varchar(100) NULL,
 [Loja] int NOT NULL,
 [Não exibir no cardápio] bit NULL DEFAULT 0,

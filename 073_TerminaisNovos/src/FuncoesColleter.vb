@@ -31,7 +31,7 @@ Module FuncoesColleter
     ''' Fills mcan, funcao and mstr by reference. The caller sizes mstr first;
     ''' LeituraTerminaisColleter passes 255 spaces.
     ''' </summary>
-    Public Declare Function tleitura Lib "Tedhubvb.dll" (ByVal conj As Short, ByRef mcan As Short, ByRef funcao As Short, ByRef mstr As String) As Short
+    Public Declare Function tleitura Lib "Tedhubvb.dll" (ByVal conj As Short, ByRef mcan As Short, ByRef funcao As Short, ByVal mstr As String) As Short
     Public Declare Function tenvioinput Lib "Tedhubvb.dll" (ByVal Nhub As Short, ByVal Nterminal As Short, ByVal limpatela As Short, ByVal linha As Short, ByVal coluna As Short, ByVal Texto As String, ByVal tipoinput As Short, ByVal tamanhoinput As Short, ByVal funcoesteclado As String, ByVal funcaoserial As Short, ByVal chave As Short, ByVal tipotorreserial As Short) As Short
     Public Declare Function configporta Lib "Tedhubvb.dll" (ByVal n As Short) As Short
 

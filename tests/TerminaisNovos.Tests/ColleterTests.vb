@@ -1,0 +1,121 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.Serialization
+Imports System.Windows.Forms
+Imports ClassesMisterChefNet
+Imports Xunit
+
+''' <summary>
+''' The wired-terminal host (FrmPrincipal and the terminal dialogue of FuncoesTerminais) with
+''' the Colleter hub stand-in (stubs/native tedhubvb.c): the keys queued in Tedhubvb.txt in the
+''' working folder take their path through the host's polling, and what the terminals are sent is
+''' in Tedhubvb.log. The host is made as its constructor and Load leave it after the licence check
+''' (Licenca_MT terminals).
+''' </summary>
+Public Class ColleterTests
+    Private Const Mesa As Integer = 9251
+    Private Const Produto As Integer = 9401
+
+    Public Sub New()
+        Ambiente.Prepara()
+    End Sub
+
+    Private Shared ReadOnly Property Modulo As Type
+        Get
+            Return GetType(TerminaisNovos.FrmPrincipal).Assembly.GetType("TerminaisNovos.FuncoesTerminais")
+        End Get
+    End Property
+
+    Private Shared Function Campo(ByVal nome As String) As FieldInfo
+        Return Modulo.GetField(nome, BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
+    End Function
+
+    ' the host after its constructor and Load: settings, the Colleter hub on COM1 with channels
+    ' 0 to 4 and their working rows
+    Private Shared Function Host() As TerminaisNovos.FrmPrincipal
+        Dim comCls = CType(Campo("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
+        Assert.True(comCls.ConfiguracaoMrCHEF(False, False))
+        Campo("Licenca_MT").SetValue(Nothing, 5)
+        Campo("ConfigModeloTerminal").SetValue(Nothing, "COLLETER")
+        Campo("DigitoMaximoMesaArz").SetValue(Nothing, 4)
+        Campo("CompletaDigitoMesaArz").SetValue(Nothing, 16)
+        comCls.FrmVenda = "MESA"
+        comCls.ConfigTipo = "Mesa"
+        comCls.ComPrint = False
+        Dim tela = CType(FormatterServices.GetUninitializedObject(GetType(TerminaisNovos.FrmPrincipal)), TerminaisNovos.FrmPrincipal)
+        GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(tela, Nothing)
+        GetType(TerminaisNovos.FrmPrincipal).GetMethod("InitializeComponent", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, Nothing)
+        TerminaisNovos.FrmPrincipal.DefInstance = tela
+        GetType(TerminaisNovos.FrmPrincipal).GetField("Canais", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(tela, 4S)
+        tela.PreparaListas()
+        Dim iniciou As Boolean
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() iniciou = CBool(Modulo.GetMethod("IniciaTerminais").Invoke(Nothing, {1S, 4S, Lista(tela), 0S, "", ""})))
+        Assert.True(iniciou, String.Join(vbLf, mensagens))
+        Return tela
+    End Function
+
+    Private Shared Function Lista(ByVal tela As TerminaisNovos.FrmPrincipal) As ListView
+        Return CType(GetType(TerminaisNovos.FrmPrincipal).GetProperty("ListTerminais", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tela), ListView)
+    End Function
+
+    Private Shared Function Conectados(ByVal tela As TerminaisNovos.FrmPrincipal) As ListView
+        Return CType(GetType(TerminaisNovos.FrmPrincipal).GetProperty("ListConectados", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tela), ListView)
+    End Function
+
+    ' one pass of the host's polling for each key in the hub's queue
+    Private Shared Function Teclas(ByVal tela As TerminaisNovos.FrmPrincipal, ByVal ParamArray chaves As String()) As String
+        Dim log = Path.Combine(Ambiente.Pasta, "Tedhubvb.log")
+        File.Delete(log)
+        File.WriteAllLines(Path.Combine(Ambiente.Pasta, "Tedhubvb.txt"), chaves)
+        Dim mensagens = Ambiente.FechandoMensagens(Sub()
+                                                       For Each chave In chaves
+                                                           Modulo.GetMethod("LeituraTerminais").Invoke(Nothing, {Lista(tela), Conectados(tela)})
+                                                       Next
+                                                   End Sub)
+        Dim texto = If(File.Exists(log), File.ReadAllText(log), "")
+        Assert.True(mensagens.Count = 0, String.Join(vbLf, mensagens) & vbLf & texto)
+        Return texto
+    End Function
+
+    ' J-073-3 (the terminal dialogue): a terminal starts, a table, the waiter and an item are
+    ' typed, and the order lands in [Movimentação]
+    <Fact>
+    Public Sub PedidoDoTerminalGravaMovimentacao()
+        Dim cripto As New ClasseSegurancaInterna
+        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & cripto.CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+                          "VALUES (" & Produto & ", 'REFRIGERANTE MT', 6.5, 1, 0, 'F', 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+        Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'LANÇAMENTO MICROTERMINAIS'")
+        Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Incluir], [Visualizar]) VALUES (1, 1, 'PDV', 'LANÇAMENTO MICROTERMINAIS', 1, 1)")
+        Dim tela = Host()
+        Try
+            Dim log = Teclas(tela, "1 2 BOOT", "1 0 " & Mesa, "1 0 1", "1 0 " & Produto, "1 0 2", "1 0")
+            Dim itens = Ambiente.Consulta("SELECT [Código Produto], [Quantidade], [Garçom] FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Assert.True(itens.Rows.Count = 1, log)
+            Assert.Equal(Produto, CInt(itens.Rows(0)(0)))
+            Assert.Equal(2D, CDec(itens.Rows(0)(1)))
+            Assert.Equal(1, CInt(itens.Rows(0)(2)))
+        Finally
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+            Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'LANÇAMENTO MICROTERMINAIS'")
+        End Try
+    End Sub
+    ' the licence: a terminal beyond Licenca_MT is refused at its start
+    <Fact>
+    Public Sub TerminalAlemDaLicencaRecusado()
+        Dim tela = Host()
+        Try
+            Campo("Licenca_MT").SetValue(Nothing, 1)
+            Dim log = Teclas(tela, "1 2 BOOT", "2 2 BOOT")
+            Assert.Contains("T1 <- MESA:", log)
+            Assert.Contains("T2 <- Acesso Negado ! Term. 2", log)
+            Assert.Equal(1, Conectados(tela).Items.Count)
+        Finally
+            tela.Dispose()
+        End Try
+    End Sub
+End Class
