@@ -39,6 +39,7 @@ CREATE PROCEDURE [Estoque_Atualizar_Item_Aberto]
 @Loja int = NULL,
 @Web bit = NULL
 AS
+-- unused: @Loja @Web (the store and web flag its callers pass; the movement has no store column)
 SELECT [Código Produto], SUM([Quantidade]) AS [Quantidade] FROM [Movimentação] WHERE [Encerrado] = 0 GROUP BY [Código Produto]
 GO
 -- a terminal leaves the list of connected terminals (028 "9997", Desconectar: 0 removes all)
@@ -75,6 +76,7 @@ CREATE PROCEDURE [Saida_Entregador]
 @Entregador varchar(100) = NULL,
 @Hora datetime = NULL
 AS
+-- unused: @Hora (the movement keeps the return's time only)
 UPDATE [Movimentação] SET [Nome Funcionário] = @Entregador, [Hora Retorno] = NULL WHERE [Nº Cupom Entrega] = @Pedido
 GO
 CREATE PROCEDURE [Entrada_Entregador]

@@ -7069,6 +7069,7 @@ CREATE PROCEDURE [Coletores_Select]
 @numeroCNPJ decimal(18,4) = NULL,
 @p2 varchar(255) = NULL
 AS
+-- unused: @p2 (its callers pass '')
 SELECT * FROM [Coletores] WHERE [Coletor] = @numeroCNPJ
 GO
 CREATE PROCEDURE [Coletores_Total]
@@ -11208,6 +11209,7 @@ CREATE PROCEDURE [Movimentacao_Cancela_F8]
 @Terminal int = NULL,
 @p3 bit = NULL
 AS
+-- unused: @p3 (the web flag its callers pass)
 DELETE FROM [Movimentação] WHERE ([MESA] = @MESA OR @MESA = 0) AND [Terminal] = @Terminal AND ([Encerrado] = 0 OR [Encerrado] IS NULL)
 GO
 CREATE PROCEDURE [Movimentacao_Desencerra_Pedido]
