@@ -49,6 +49,46 @@ Public Class ComandasTests
         End Try
     End Sub
 
+    ' J-001-4: an order sent by a handheld for a table lands in [Movimentação], closed for the
+    ' kitchen and with the waiter it names; the request's line holds terminal, sector, table,
+    ' people, waiter, product, quantity and observation at fixed columns
+    <Fact>
+    Public Sub PedidoGravaMovimentacao()
+        Configura()
+        Dim comCls = CType(Modulo.GetField("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
+        comCls.ComPrint = False
+        Const Produto As Integer = 9501
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+                          "VALUES (" & Produto & ", 'SUCO POCKET', 7.5, 1, 0, 'F', 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+        Try
+            Dim linha = "7".PadRight(5) & "1".PadRight(5) & "".PadRight(5) & CStr(Mesa).PadRight(13) & "0".PadRight(13) & "1".PadRight(13) &
+                        CStr(Produto).PadRight(14) & "2".PadRight(13) & "SEM GELO".PadRight(100) & "".PadRight(13) & "0".PadRight(13)
+            Assert.StartsWith("1", Solicita("pedido7.txt", "1" & vbCrLf & "MESA" & vbCrLf & linha))
+            Dim itens = Ambiente.Consulta("SELECT [Código Produto], [Quantidade], [Garçom], [Encerrado] FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Assert.Equal(1, itens.Rows.Count)
+            Assert.Equal(Produto, CInt(itens.Rows(0)(0)))
+            Assert.Equal(2D, CDec(itens.Rows(0)(1)))
+            Assert.Equal(1, CInt(itens.Rows(0)(2)))
+            Assert.True(CBool(itens.Rows(0)(3)))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+        End Try
+    End Sub
+
+    ' J-001-11 and J-001-12: a settings field read by table and field name, and a query the
+    ' handheld sends answered with its one field
+    <Fact>
+    Public Sub ConfiguracaoEConsultaDoColetor()
+        Configura()
+        Assert.Equal("LOJA 1", Solicita("Configuracoes7.txt", "Lojas" & vbCrLf & "NOME LOJA").Split({vbCrLf}, StringSplitOptions.None)(0))
+        Dim linhas = Solicita("Retorno7.txt", "Razão Social" & vbCrLf & "SELECT [Razão Social] FROM [Lojas] WHERE [Código Loja] = 1").Split({vbCrLf}, StringSplitOptions.None)
+        Assert.Equal("1", linhas(0))
+        Assert.Equal("LOJA 1", linhas(1))
+    End Sub
+
     ' J-001-2: a waiter's sign-in for a module is refused with a wrong password and accepted with his own
     <Fact>
     Public Sub LoginConfereSenhaDoGarcom()
