@@ -39,6 +39,7 @@ CREATE PROCEDURE [Estoque_Atualizar_Item_Aberto]
 @Loja int = NULL,
 @Web bit = NULL
 AS
+-- unused: @Loja @Web (the store and web flag its callers pass; the movement has no store column)
 SELECT [Código Produto], SUM([Quantidade]) AS [Quantidade] FROM [Movimentação] WHERE [Encerrado] = 0 GROUP BY [Código Produto]
 GO
 -- a terminal leaves the list of connected terminals (028 "9997", Desconectar: 0 removes all)
@@ -60,4 +61,27 @@ CREATE PROCEDURE [Coletores_Update]
 @p9 bit = NULL
 AS
 UPDATE [Coletores] SET [Código Garçom] = @txt, [Hora] = @ToLongTimeString, [Nome Garçom] = @Coletor, [Setor] = @Loja, [GUID] = @GUID, [Data] = @ToShortDateString, [Pocket] = @p8, [X64] = @p9 WHERE [Coletor] = @Crt
+GO
+-- a sold item's happy-hour entry goes with it when the item is deleted (ProdutoDelete)
+CREATE PROCEDURE [ItensHappyHour_Delete]
+@Mesa int = NULL,
+@Contador int = NULL
+AS
+DELETE FROM [itenshappyhour] WHERE [MESA] = @Mesa AND [ContadorUnico] = @Contador
+GO
+-- a delivery order leaves with its delivery person (073's "SAIDA ENTREGADORES") and comes back
+-- (ClasseFuncoesGerais.EntradaEntregador)
+CREATE PROCEDURE [Saida_Entregador]
+@Pedido int = NULL,
+@Entregador varchar(100) = NULL,
+@Hora datetime = NULL
+AS
+-- unused: @Hora (the movement keeps the return's time only)
+UPDATE [Movimentação] SET [Nome Funcionário] = @Entregador, [Hora Retorno] = NULL WHERE [Nº Cupom Entrega] = @Pedido
+GO
+CREATE PROCEDURE [Entrada_Entregador]
+@Pedido int = NULL,
+@Hora datetime = NULL
+AS
+UPDATE [Movimentação] SET [Hora Retorno] = @Hora WHERE [Nº Cupom Entrega] = @Pedido
 GO

@@ -1297,6 +1297,7 @@ CREATE TABLE [Configurações Compras] (
 )
 GO
 CREATE TABLE [Configurações Conta] (
+[ImprimeHoraConferenciaProduto] bit NULL DEFAULT 0,
 [Alertar Repique Dinheiro] varchar(100) NULL,
 [Asterisco Recebe] varchar(100) NULL,
 [Contra Vale Obrigatório] varchar(100) NULL,
@@ -2755,6 +2756,7 @@ CREATE TABLE [EstadosCv0909] (
 )
 GO
 CREATE TABLE [Estoque] (
+[Desabilitar Acréscimo em Itens Delivery] bit NULL DEFAULT 0,
 [Subgrupo] varchar(100) NULL,
 [Loja] int NOT NULL,
 [Não exibir no cardápio] bit NULL DEFAULT 0,
@@ -4091,6 +4093,7 @@ CREATE TABLE [Motivos Pontos Franquia] (
 GO
 CREATE TABLE [Movimentação] (
 [MESA] int NULL,
+[Nome Cliente] varchar(100) NULL,
 [Nº Cupom Entrega] int NULL,
 [Nº Cupom Entrega central] int NULL,
 [PagamentoAlteradoCentralEntrega] bit NULL DEFAULT 0,
@@ -6005,6 +6008,9 @@ CONSTRAINT [PK_Unidades] PRIMARY KEY ([id])
 GO
 CREATE TABLE [Vendas Especiais] (
 [Mesa] int NULL,
+[Terminal] int NULL,
+[ContadorUnicoMovimentacao] int NULL,
+[Quantidade] decimal(18,4) NULL,
 [Cupom Entrega] varchar(100) NULL,
 [Cupom Balcão] varchar(100) NULL,
 [Encerrado] bit NULL DEFAULT 0,
@@ -7224,6 +7230,7 @@ CREATE PROCEDURE [Coletores_Select]
 @numeroCNPJ decimal(18,4) = NULL,
 @p2 varchar(255) = NULL
 AS
+-- unused: @p2 (its callers pass '')
 SELECT * FROM [Coletores] WHERE [Coletor] = @numeroCNPJ
 GO
 CREATE PROCEDURE [Coletores_Total]
@@ -11641,6 +11648,7 @@ CREATE PROCEDURE [Movimentacao_Cancela_F8]
 @Terminal int = NULL,
 @p3 bit = NULL
 AS
+-- unused: @p3 (the web flag its callers pass)
 DELETE FROM [Movimentação] WHERE ([MESA] = @MESA OR @MESA = 0) AND [Terminal] = @Terminal AND ([Encerrado] = 0 OR [Encerrado] IS NULL)
 GO
 CREATE PROCEDURE [Movimentacao_Desencerra_Pedido]
