@@ -60,7 +60,7 @@ Module Modulo
         ' Fallback chain: [Rede MDB] first, then [Rede Local], then the literal MISTERCHEFNET.
         baseConfig = ComCls.ReadConfig("Rede MDB", "Banco", ComCls.ReadConfig("Rede Local", "Banco", "MISTERCHEFNET", "C:\ms\misterchefnet\misterchefnet.ini"), "C:\ms\misterchefnet\misterchefnet.ini")
         userConfig = ComCls.ReadConfig("Rede MDB", "Usuario", ComCls.ReadConfig("Rede Local", "Usuario", "sa", "C:\ms\misterchefnet\misterchefnet.ini"), "C:\ms\misterchefnet\misterchefnet.ini")
-        passConfig = claSenhaConexao.GetSenhaConexao(claSenhaConexao.EnuSenhaConexao.SenhaMdb)
+        passConfig = claSenhaConexao.GetSenhaConexao(claSenhaConexao.EnuSenhaConexao.Enum_pwdIdMDB)
 
         ' The server-side settings default to the local values already read, so an INI without a
         ' [Rede] section points both sets at the same server.
@@ -71,7 +71,7 @@ Module Modulo
         'Dados de Conexão do banco servidor
         baseConfigS = ComCls.ReadConfig("Rede", "Banco", baseConfig, "C:\ms\misterchefnet\misterchefnet.ini")
         userConfigS = ComCls.ReadConfig("Rede", "Usuario", userConfig, "C:\ms\misterchefnet\misterchefnet.ini")
-        passConfigS = claSenhaConexao.GetSenhaConexao(claSenhaConexao.EnuSenhaConexao.SenhaSQL)
+        passConfigS = claSenhaConexao.GetSenhaConexao(claSenhaConexao.EnuSenhaConexao.Enum_SenhaDados)
 
         'Recebendo arquivo de banco sera padão o configurado
         bancoConfig = baseConfig

@@ -241,7 +241,7 @@ Public Class claScriptVersao
 
                 If Config.ConfigEstado IsNot Nothing AndAlso Config.ConfigEstado.Trim.Length > 0 Then
                     strArquivoOlhoNoImpostoZip = strPath & "TabelaIBPTax" & Config.ConfigEstado & strVersaoOlhoNoImpostoScript & ".sql"
-                    If File.Exists(strArquivoOlhoNoImpostoZip) Then
+                    If IO.File.Exists(strArquivoOlhoNoImpostoZip) Then
 
                         strScript = System.IO.File.ReadAllText(strArquivoOlhoNoImpostoZip, System.Text.Encoding.GetEncoding("ISO-8859-1"))
                         If Not AplicarScript(strScript, intVerMrChef.ToString) Then
@@ -257,7 +257,7 @@ Public Class claScriptVersao
             If (dt IsNot Nothing AndAlso dt.Rows.Count > 0) Then
                 Dim texto As String = ""
                 For j As Integer = 0 To dt.Rows.Count - 1
-                    texto = String.Format("EXECUTE TimesFutebol_InsertInicial {0}", banco(dt.Rows(j).Item("Código Loja").ToString, False))
+                    texto = String.Format("EXECUTE TimesFutebol_InsertInicial {0}", Numero.banco(dt.Rows(j).Item("Código Loja").ToString, False))
                     If Not m_cConexao.ExecutaComando(texto) Then
                         Exit Function
                     End If
@@ -625,12 +625,12 @@ Public Class claScriptVersao
                     Directory.CreateDirectory("C:\Temp")
                 End If
 
-                File.WriteAllText("C:\Temp\tempTexto.txt", texto)
+                IO.File.WriteAllText("C:\Temp\tempTexto.txt", texto)
 
-                Dim RetornoLeitura() As String = File.ReadAllLines("C:\Temp\tempTexto.txt")
+                Dim RetornoLeitura() As String = IO.File.ReadAllLines("C:\Temp\tempTexto.txt")
 
                 Try
-                    File.Delete("C:\Temp\tempTexto.txt")
+                    IO.File.Delete("C:\Temp\tempTexto.txt")
                 Catch ex As Exception
                 End Try
                 Return RetornoLeitura

@@ -7,45 +7,7 @@ Imports System.IO
 
 Partial Public Class claScriptVersaoAntigo
     Inherits System.Windows.Forms.Form
-    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents RepositoryItemImageComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
-    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents GridColumn10 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents GridColumn11 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents GridColumn7 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents RepositoryItemImageComboBox2 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
-    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents RepositoryItemImageComboBox3 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
-    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents GridColumn8 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents RepositoryItemImageComboBox4 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
-    Friend WithEvents GridView8 As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents GridColumn9 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents GridControl5 As DevExpress.XtraGrid.GridControl
-    Friend WithEvents GridView9 As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents GridColumn12 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents RepositoryItemImageComboBox5 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
-    Friend WithEvents GridView10 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
-    Friend WithEvents GridColumn13 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents GridColumn14 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gdvOriginal As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents gdcOriginal As DevExpress.XtraGrid.GridControl
-    Friend WithEvents gdcComum As DevExpress.XtraGrid.GridControl
-    Friend WithEvents gdvComum As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents gdcOriginal_C As DevExpress.XtraGrid.GridControl
-    Friend WithEvents gdvOriginal_C As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents gdcComum_C As DevExpress.XtraGrid.GridControl
-    Friend WithEvents gdvComum_C As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents gbxStatus As System.Windows.Forms.GroupBox
-    Public WithEvents pbStatus As System.Windows.Forms.ProgressBar
-    Friend WithEvents lblFundo As System.Windows.Forms.Label
 
     Private Sub btnBegin_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         start()
@@ -62,7 +24,7 @@ Partial Public Class claScriptVersaoAntigo
                 gbxStatus.Text = "Fazendo backup da base..."
                 frmEvent()
                 'BACKUP MISTERCHEF
-                If ComCls.BackupMisterChefRapido("AjusteBD") Then 'Backup banco de dados Mister Chef
+                If ComCls.BackupSelleRioRapido("AjusteBD") Then 'Backup banco de dados Mister Chef
                     pbStatus.Value = 100
                     frmEvent()
                 Else

@@ -1,4 +1,4 @@
-// Stands in for SQL Server's catalogue: sysobjects, syscolumns, master..sysdatabases/sysaltfiles,
+// Stands in for SQL Server's catalogue: sysobjects, syscolumns, master..sysdatabases/sysaltfiles/sysprocesses,
 // INFORMATION_SCHEMA views, OBJECT_ID, OBJECTPROPERTY and COLUMNPROPERTY, written as queries over
 // MariaDB's information_schema and the stand-in's own table of procedures (tds.procedimentos).
 // Object ids are a hash of database and name; tables keep their T-SQL name in their comment.
@@ -84,6 +84,9 @@ static class Catalogo
                 "UNION ALL SELECT 'char', 175, 175, 8000 UNION ALL SELECT 'varchar', 167, 167, 8000 UNION ALL SELECT 'nvarchar', 231, 231, 8000 UNION ALL SELECT 'ntext', 99, 99, 16 " +
                 "UNION ALL SELECT 'image', 34, 34, 16 UNION ALL SELECT 'varbinary', 165, 165, 8000)",
             "sysdatabases" or "databases" => Bancos($"s.schema_name AS name, {Oid("s.schema_name", "''")} AS dbid, {Oid("s.schema_name", "''")} AS database_id, {Arquivo} AS filename, 0 AS status, 80 AS cmptlevel"),
+            // the sessions on the server, from MariaDB's: spid is the session's connection id
+            "sysprocesses" => $"(SELECT p.id AS spid, {Oid("p.db", "''")} AS dbid, p.user AS loginame, '' AS nt_domain, '' AS nt_username, NOW() - INTERVAL p.time SECOND AS login_time, " +
+                "p.host AS hostname, p.command AS cmd, '' AS program_name, IF(p.command = 'Sleep', 'sleeping', 'runnable') AS status FROM information_schema.processlist p)",
             "sysaltfiles" or "master_files" => Bancos($"{Oid("s.schema_name", "''")} AS dbid, {Oid("s.schema_name", "''")} AS database_id, 1 AS fileid, s.schema_name AS name, {Arquivo} AS filename, {Arquivo} AS physical_name"),
             _ => null
         };

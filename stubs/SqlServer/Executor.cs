@@ -387,6 +387,15 @@ class Executor : IDisposable
         Feito(e, 0xC1, rows.Count, true);
     }
 
+    /// <summary>A procedure's argument: a bare name (EXEC sp_helpindex [Grupo Subgrupo]) is the
+    /// text of that name, as SQL Server takes it.</summary>
+    object Argumento(ScalarExpression x, Tradutor tr, Escopo e) => x switch
+    {
+        IdentifierLiteral id => id.Value,
+        ColumnReferenceExpression c when c.MultiPartIdentifier?.Identifiers.Count == 1 => c.MultiPartIdentifier.Identifiers[0].Value,
+        _ => Avaliar(x, tr, e)
+    };
+
     object Avaliar(ScalarExpression x, Tradutor tr, Escopo e) => x switch
     {
         null => DBNull.Value,
@@ -713,7 +722,7 @@ class Executor : IDisposable
             case "sp_helpindex":
                 {
                     var tr = new Tradutor(Analisar("SELECT 1"), this);
-                    Consulta("SELECT index_name AS index_name, IF(non_unique = 0, 'unique', 'nonclustered') AS index_description, GROUP_CONCAT(column_name ORDER BY seq_in_index SEPARATOR ', ') AS index_keys " +
+                    Consulta("SELECT IF(index_name = 'PRIMARY', CONCAT('PK_', table_name), index_name) AS index_name, IF(index_name = 'PRIMARY', 'clustered, unique, primary key located on PRIMARY', IF(non_unique = 0, 'nonclustered, unique located on PRIMARY', 'nonclustered located on PRIMARY')) AS index_description, GROUP_CONCAT(column_name ORDER BY seq_in_index SEPARATOR ', ') AS index_keys " +
                         $"FROM information_schema.statistics WHERE table_schema = DATABASE() AND table_name = {Tradutor.L(NomeSimples(Convert.ToString(args[0].valor)))} GROUP BY index_name, non_unique", tr, e);
                     return (0, saidas);
                 }
@@ -788,7 +797,7 @@ class Executor : IDisposable
                 {
                     string nome = pr.ProcedureReference.ProcedureReference?.Name?.BaseIdentifier.Value
                         ?? Convert.ToString(Avaliar(pr.ProcedureReference.ProcedureVariable, tr, e));
-                    var args = pr.Parameters.Select(p => (p.Variable?.Name ?? "", Avaliar(p.ParameterValue, tr, e), p.IsOutput, p.ParameterValue is VariableReference v && e.Vars.TryGetValue(v.Name, out var x) ? x.Tipo : "")).ToList();
+                    var args = pr.Parameters.Select(p => (p.Variable?.Name ?? "", Argumento(p.ParameterValue, tr, e), p.IsOutput, p.ParameterValue is VariableReference v && e.Vars.TryGetValue(v.Name, out var x) ? x.Tipo : "")).ToList();
                     var pe = new Escopo { Proc = true };
                     var (ret, saidas) = Procedimento(nome, args, pe);
                     foreach (var (i, v) in saidas)
