@@ -822,6 +822,9 @@ class Executor : IDisposable
             string erro = p.StandardError.ReadToEnd(); p.WaitForExit();
             if (p.ExitCode != 0) throw new ErroSql(3201, $"Cannot open backup device '{arq}'. {erro}");
         }
+        // WITH STATS: the progress messages, here once the copy is whole
+        if (bk.Options.Any(o => o.OptionKind == BackupOptionKind.Stats))
+            w.Mensagem(false, 3211, 0, "100 percent processed.");
         w.Mensagem(false, 4035, 0, $"Processed database '{db}'.");
         w.Mensagem(false, 3014, 0, "BACKUP DATABASE successfully processed.");
     }
