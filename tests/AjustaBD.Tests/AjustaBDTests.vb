@@ -41,8 +41,9 @@ Public Class AjustaBDTests
 
         Ambiente.Consulta("USE [" & Banco & "]; ALTER TABLE [Lojas] DROP CONSTRAINT [PK_Lojas]")
         Assert.False(Existe("SELECT name FROM sysobjects WHERE id = OBJECT_ID(N'[PK_Lojas]') AND type = 'K'"))
-        Modulo.GetMethod("SetPrimaryKeys", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() Modulo.GetMethod("SetPrimaryKeys", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing))
 
+        Assert.Empty(mensagens)
         Assert.True(Existe("SELECT name FROM sysobjects WHERE id = OBJECT_ID(N'[PK_Lojas]') AND type = 'K'"))
     End Sub
 
@@ -62,7 +63,9 @@ Public Class AjustaBDTests
         Assert.False(Existe("SELECT name FROM sysindexes WHERE id = OBJECT_ID('Clientes') AND name = 'IX_Clientes_Novo'"))
 
         Dim versao As New claScriptVersao
-        versao.CriaIndexes(174)
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() versao.CriaIndexes(174))
+
+        Assert.Empty(mensagens)
 
         Assert.True(Existe("SELECT name FROM sysindexes WHERE id = OBJECT_ID('Clientes') AND name = 'IX_Clientes_Novo'"))
         Assert.True(Existe("SELECT name FROM sysindexes WHERE id = OBJECT_ID('Fechamentos Recebidos') AND name = 'IX_Fechamentos_Recebidos_Loja_Nº_Caixa'"))
