@@ -9,7 +9,8 @@ Namespace ClassesMisterChefNet
 Partial Public Class ClasseFuncoesGerais
 
     ''' <summary>
-    ''' Runs Comando once and copies columns of the first row only into Retorno1 to Retorno66.
+    ''' Runs Comando once and copies columns of the first row only into Retorno1 to Retorno66
+    ''' (the closing importer, 047, passes names up to Campo102; past Campo66 there is no Retorno).
     ''' CampoN always feeds RetornoN by position. TemWEB picks the remote service. Otherwise the
     ''' query runs on clsConnection when that is set, or else on StringConnR. The Retorno values are
     ''' written in place rather than returned, so the next call replaces them and callers must read
@@ -78,7 +79,43 @@ Partial Public Class ClasseFuncoesGerais
                                       Optional ByVal Campo63 As String = "",
                                       Optional ByVal Campo64 As String = "",
                                       Optional ByVal Campo65 As String = "",
-                                      Optional ByVal Campo66 As String = "") As Boolean
+                                      Optional ByVal Campo66 As String = "",
+                                      Optional ByVal Campo67 As String = "",
+                                      Optional ByVal Campo68 As String = "",
+                                      Optional ByVal Campo69 As String = "",
+                                      Optional ByVal Campo70 As String = "",
+                                      Optional ByVal Campo71 As String = "",
+                                      Optional ByVal Campo72 As String = "",
+                                      Optional ByVal Campo73 As String = "",
+                                      Optional ByVal Campo74 As String = "",
+                                      Optional ByVal Campo75 As String = "",
+                                      Optional ByVal Campo76 As String = "",
+                                      Optional ByVal Campo77 As String = "",
+                                      Optional ByVal Campo78 As String = "",
+                                      Optional ByVal Campo79 As String = "",
+                                      Optional ByVal Campo80 As String = "",
+                                      Optional ByVal Campo81 As String = "",
+                                      Optional ByVal Campo82 As String = "",
+                                      Optional ByVal Campo83 As String = "",
+                                      Optional ByVal Campo84 As String = "",
+                                      Optional ByVal Campo85 As String = "",
+                                      Optional ByVal Campo86 As String = "",
+                                      Optional ByVal Campo87 As String = "",
+                                      Optional ByVal Campo88 As String = "",
+                                      Optional ByVal Campo89 As String = "",
+                                      Optional ByVal Campo90 As String = "",
+                                      Optional ByVal Campo91 As String = "",
+                                      Optional ByVal Campo92 As String = "",
+                                      Optional ByVal Campo93 As String = "",
+                                      Optional ByVal Campo94 As String = "",
+                                      Optional ByVal Campo95 As String = "",
+                                      Optional ByVal Campo96 As String = "",
+                                      Optional ByVal Campo97 As String = "",
+                                      Optional ByVal Campo98 As String = "",
+                                      Optional ByVal Campo99 As String = "",
+                                      Optional ByVal Campo100 As String = "",
+                                      Optional ByVal Campo101 As String = "",
+                                      Optional ByVal Campo102 As String = "") As Boolean
 
         Dim inicia As Date
         ' This stays False until every requested column has been copied. An exception partway

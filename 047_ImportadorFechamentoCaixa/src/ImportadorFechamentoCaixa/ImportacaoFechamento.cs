@@ -1,4 +1,4 @@
-using ClassesSelleRioNet;
+using ClassesMisterChefNet;
 using RenroNex.Web;
 using System;
 using System.Collections.Generic;
@@ -9,9 +9,9 @@ using System.Windows.Forms;
 using System.Data.SqlClient;
 using System.Text.RegularExpressions;
 using System.Data;
-using ClassesSelleRioNet.BancoDados.Util;
+using ClassesMisterChefNet.BancoDados.Util;
 using ImportadorFechamentoCaixa;
-using ClassesSelleRioNet.Configuracoes;
+using ClassesMisterChefNet.Configuracoes;
 using RenroNex.Extensions;
 
 namespace ImportadorFechamentoCaixa

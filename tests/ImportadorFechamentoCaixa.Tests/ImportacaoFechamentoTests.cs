@@ -1,0 +1,81 @@
+using System;
+using System.IO;
+using System.Linq;
+using ICSharpCode.SharpZipLib.Zip;
+using ImportadorFechamentoCaixa;
+using Xunit;
+
+namespace ImportadorFechamentoCaixa.Tests
+{
+    // The closing importer's C# half (047) behind its licence check (the FTP settings and the
+    // licence's folder as its window takes them): the stores' closings are fetched from the head
+    // office's FTP stand-in, deleted there, unpacked and listed by store, register and number.
+    public class ImportacaoFechamentoTests
+    {
+        [System.Runtime.InteropServices.DllImport("libc")]
+        static extern int symlink(string alvo, string link);
+
+        // J-047-1: a closing zip on the FTP is downloaded, removed there, unpacked and listed
+        [Fact]
+        public void FechamentoDoFtpEBaixadoDescompactadoEListado()
+        {
+            string pasta = Path.Combine(Path.GetTempPath(), "importacao" + Guid.NewGuid().ToString("N"));
+            string raiz = Path.Combine(pasta, "ftp");
+            string recebidos = Path.Combine(pasta, "C:/Ms/SelleRioNet/Dados/Fechamentos/Recebidos");
+            Directory.CreateDirectory(Path.Combine(raiz, "database", "96700001"));
+            Directory.CreateDirectory(recebidos);
+            // the INI files the library reads its settings from, pointing at the SQL Server stand-in
+            Directory.CreateDirectory(Path.Combine(pasta, "C:/Ms/MisterChefNet"));
+            Directory.CreateDirectory(Path.Combine(pasta, "C:/Ms/dravedex"));
+            string rede = "Servidor=localhost\nBanco=MISTERCHEFNET\nUsuario=sa\n";
+            string ini = "[Rede]\n" + rede + "[Rede Local]\n" + rede + "[Rede MDB]\nServidor=localhost\n[Dados do Cliente]\nLoja=1\n";
+            foreach (string arquivoIni in new[] { "misterchefnet.ini", "Misterchefnet.ini", "MisterChefNet.ini", "MISTERCHEFNET.INI" })
+                File.WriteAllText(Path.Combine(pasta, "C:/Ms/MisterChefNet", arquivoIni), ini);
+            File.WriteAllText(Path.Combine(pasta, "C:/Ms/dravedex/dravedex.ini"), "[Rede]\nSenha=\n[Rede Local]\nSenha=\n");
+            // each spelling of the folders the code names
+            symlink("C:", Path.Combine(pasta, "c:"));
+            symlink("Ms", Path.Combine(pasta, "C:/ms"));
+            symlink("MisterChefNet", Path.Combine(pasta, "C:/Ms/misterchefnet"));
+            symlink("MisterChefNet", Path.Combine(pasta, "C:/Ms/Misterchefnet"));
+            symlink("SelleRioNet", Path.Combine(pasta, "C:/Ms/sellerionet"));
+            symlink("dravedex", Path.Combine(pasta, "C:/Ms/DraveDex"));
+            // a made-up closing, zipped with the stores' password as the closing sender leaves it
+            string nome = "LJ0001CX001DT01022026No0007Per01";
+            using (ZipOutputStream zip = new ZipOutputStream(File.Create(Path.Combine(raiz, "database", "96700001", nome + ".zip"))))
+            {
+                zip.Password = "ZIP_PASSWORD_PLACEHOLDER";
+                zip.PutNextEntry(new ZipEntry(nome + ".mdb"));
+                byte[] dados = Enumerable.Range(0, 3000).Select(i => (byte)(i % 253)).ToArray();
+                zip.Write(dados, 0, dados.Length);
+            }
+            File.WriteAllText(Path.Combine(raiz, "database", "96700001", "leia-me.txt"), "não é fechamento");
+            int porta = 21000 + new Random().Next(5000);
+            var ftp = Ftp.Servidor.Iniciar(raiz, porta, "loja", "s3nha");
+            string anterior = Environment.CurrentDirectory;
+            Environment.CurrentDirectory = pasta;
+            try
+            {
+                var importacao = new ImportacaoFechamento(DadosGerais.ComCls);
+                importacao.ConfiguracaoFTP = new ConfiguracaoFTPDTO { Site = "127.0.0.1:" + porta, Usuario = "loja", Senha = "s3nha", Diretorio = "96700001" };
+                var fechamentos = importacao.BaixarArquivosFechamentos();
+
+                var fechamento = Assert.Single(fechamentos);
+                Assert.Equal("0001", fechamento.Loja);
+                Assert.Equal(1, fechamento.NumeroCaixa);
+                Assert.Equal(7, fechamento.NumeroFechamento);
+                Assert.Equal(1, fechamento.Periodo);
+                Assert.Equal(new DateTime(2026, 2, 1), fechamento.DataFechamento);
+                Assert.False(fechamento.Complementar);
+                Assert.False(File.Exists(Path.Combine(raiz, "database", "96700001", nome + ".zip")));
+                Assert.True(File.Exists(Path.Combine(raiz, "database", "96700001", "leia-me.txt")));
+                Assert.Equal(3000, new FileInfo(Path.Combine(recebidos, nome + ".mdb")).Length);
+                Assert.False(File.Exists(Path.Combine(recebidos, nome + ".zip")));
+            }
+            finally
+            {
+                Environment.CurrentDirectory = anterior;
+                ftp.StopAsync(System.Threading.CancellationToken.None).Wait();
+            }
+        }
+    }
+}
