@@ -6498,7 +6498,7 @@ CREATE PROCEDURE [Caixa_XML_Enviado_Insert]
 @Weekly bit = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Caixa XML Enviado] ([Weekly], [Loja]) VALUES (@Weekly, @Loja)
+INSERT INTO [Caixa XML Enviado] ([Data], [Weekly], [Loja]) VALUES (@Envio, @Weekly, @Loja)
 GO
 CREATE PROCEDURE [CaixasemUso_Select]
 @p1 varchar(255) = NULL

@@ -44,6 +44,49 @@ Public Class EnvioTests
         End Try
     End Sub
 
+    ' J-018-2: the day's sales (sales count and total from [Produto]) go as XML to the franchise
+    ' sales service stand-in, which keeps the report; the day is recorded as sent
+    <Fact>
+    Public Sub VendasDoDiaVaoAoServicoDaFranquia()
+        Const Loja As Integer = 9917
+        Dim ontem = Date.Today.AddDays(-1)
+        Dim pastaRelatorios = Path.Combine(Ambiente.Pasta, "vendas-franquia")
+        Dim porta = 28000 + New Random().Next(3000)
+        Dim servico = Global.VendasFranquia.Servico.Iniciar("http://127.0.0.1:" & porta & "/", pastaRelatorios)
+        Try
+            ' the sales XML folder (the library's folder check takes every Windows path for the
+            ' Windows system folder here, whose name Mono leaves empty, and creates none)
+            Directory.CreateDirectory(Pasta("C:/Ms/SelleRioNet/Dados/XML/Enviados"))
+            File.WriteAllLines(Pasta("C:/Ms/SelleRioNet/Sellerionet.ini"), {"[Envio XML]", "Url=http://127.0.0.1:" & porta & "/webservices/misterchefsales/service.asmx", "[Dados do Cliente]", "Loja=" & Loja})
+            Ambiente.Consulta("DELETE FROM [Caixa XML Enviado] WHERE [Loja] = " & Loja & "; DELETE FROM [Produto] WHERE [Loja] = " & Loja & "; DELETE FROM [Descontos] WHERE [Loja] = " & Loja)
+            Dim data = "'" & ontem.ToString("yyyy-MM-dd") & "'"
+            Ambiente.Consulta("INSERT INTO [Produto] ([Nº Cupom], [Data Caixa], [Loja], [Composição], [Quantidade], [Preço]) VALUES (501, " & data & ", " & Loja & ", 0, 2, 10.5); " &
+                              "INSERT INTO [Produto] ([Nº Cupom], [Data Caixa], [Loja], [Composição], [Quantidade], [Preço]) VALUES (501, " & data & ", " & Loja & ", 0, 1, 3); " &
+                              "INSERT INTO [Produto] ([Nº Cupom], [Data Caixa], [Loja], [Composição], [Quantidade], [Preço]) VALUES (502, " & data & ", " & Loja & ", 0, 1, 6); " &
+                              "INSERT INTO [Produto] ([Nº Cupom], [Data Caixa], [Loja], [Composição], [Quantidade], [Preço]) VALUES (502, " & data & ", " & Loja & ", 1, 5, 100)")
+            ComCLS.ConfiguracaoMrCHEF(False, False)
+            ClasseFuncoesGerais.ConfigLoja = CStr(Loja)
+            Config.Config_MultiLojas_Grupo_Franquia = "SALAD CREATIONS"
+
+            ' the window as its constructor leaves it (its lock is the sending's, which the other test runs)
+            Dim tela = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(EnviaCaixasNet.Frm_Envia_Caixas)), EnviaCaixasNet.Frm_Envia_Caixas)
+            GetType(Windows.Forms.Form).GetConstructor(Type.EmptyTypes).Invoke(tela, Nothing)
+            GetType(EnviaCaixasNet.Frm_Envia_Caixas).GetField("OpenInternet", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(tela, New ClassesInternet)
+            GetType(EnviaCaixasNet.Frm_Envia_Caixas).GetMethod("InitializeComponent", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, Nothing)
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() GetType(EnviaCaixasNet.Frm_Envia_Caixas).GetMethod("CaixaTextoDayXML", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, Nothing))
+
+            Assert.True(mensagens.Count = 0, String.Join(" / ", mensagens))
+            Dim relatorio = XDocument.Load(Path.Combine(pastaRelatorios, "Daily-LJ" & Loja & "-" & ontem.ToString("yyyy-MM-dd") & ".xml")).Descendants("SalesDetail").Single()
+            Assert.Equal(2, CInt(relatorio.Element("NoOfSales").Value))
+            Assert.Equal(30.0, Double.Parse(relatorio.Element("TotalSales").Value, Globalization.CultureInfo.InvariantCulture))
+            Assert.Equal(15.0, Double.Parse(relatorio.Element("AverageTicketAmount").Value, Globalization.CultureInfo.InvariantCulture))
+            Assert.Equal(ontem, CDate(Ambiente.Consulta("SELECT MAX([Data]) FROM [Caixa XML Enviado] WHERE [Loja] = " & Loja & " AND [Weekly] = 0").Rows(0)(0)).Date)
+        Finally
+            servico.Stop()
+            Ambiente.Consulta("DELETE FROM [Caixa XML Enviado] WHERE [Loja] = " & Loja & "; DELETE FROM [Produto] WHERE [Loja] = " & Loja)
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>
