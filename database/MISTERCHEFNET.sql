@@ -2711,6 +2711,8 @@ CREATE TABLE [EstadosCv0909] (
 GO
 CREATE TABLE [Estoque] (
 [Subgrupo] varchar(100) NULL,
+[Background LC] int NULL,
+[Foreground LC] int NULL,
 [Loja] int NOT NULL,
 [Não exibir no cardápio] bit NULL DEFAULT 0,
 [Produto Composto] bit NULL DEFAULT 0,
@@ -2790,7 +2792,6 @@ CREATE TABLE [Estoque] (
 [Valor Compra] decimal(18,4) NULL,
 [Prazo Entrega] varchar(100) NULL,
 [Condição Pagamento] varchar(100) NULL,
-[Quantidade] decimal(18,4) NULL,
 [Transferência] varchar(100) NULL,
 [Botao Touch Cor 1] varchar(100) NULL,
 [Botao Touch Cor 2] varchar(100) NULL,
@@ -11110,11 +11111,14 @@ SELECT * FROM [Modo Preparo]
 GO
 CREATE PROCEDURE [Monitor_Numero_ID]
 AS
-SELECT * FROM [Monitor]
+-- the next order number the KDS bridge (064) gives an order
+SELECT ISNULL(MAX([Contador Finalização]), 0) + 1 AS [Nº ID] FROM [Monitor]
 GO
 CREATE PROCEDURE [Monitor_Numero_ID_GuidVenda]
+@GuidVendaGravar varchar(50) = NULL
 AS
-SELECT * FROM [Monitor]
+-- the number an order (sale) already took on the KDS, if any
+SELECT MAX([Contador Finalização]) AS [Contador Finalização] FROM [Monitor] WHERE [GuidVendaGravar] = @GuidVendaGravar
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Carrega_Grade]
 AS

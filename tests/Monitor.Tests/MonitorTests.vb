@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Xml.Linq
 Imports System.Reflection
 Imports System.Runtime.Serialization
 Imports System.Windows.Forms
@@ -15,7 +16,7 @@ Public Class MonitorTests
     Private Const Ponto As String = "ZZ MONITOR TESTE"
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Ambiente.Consulta("DELETE FROM [Monitor] WHERE [Local Impressão] = '" & Ponto & "'")
+        Ambiente.Consulta("DELETE FROM [Monitor] WHERE [Local Impressão] = '" & Ponto & "'; DELETE FROM [Estoque] WHERE [Código Produto] = 90641")
     End Sub
 
     Public Sub New()
@@ -112,6 +113,43 @@ Public Class MonitorTests
             relogio.Dispose()
             Assert.False(CBool(Ambiente.Consulta("SELECT [Apagado] FROM [Monitor] WHERE [Contador Unico] = " & contador).Rows(0)(0)))
             Assert.True(CType(Membro(tela, "pnlPaineis1"), Control).Visible)
+        Finally
+            tela.Dispose()
+        End Try
+    End Sub
+
+    ' J-064-2: the KDS bridge writes an order's items for the outside KDS software
+    ' (orderinfo\<order>.xml in its folder) and marks them sent with the order's number
+    <Fact>
+    Public Sub PonteKdsGravaOPedidoEmXml()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 90641; INSERT INTO [Estoque] ([Código Produto], [Loja], [Subgrupo], [Background LC], [Foreground LC]) VALUES (90641, " & ClasseFuncoesGerais.ConfigLoja & ", 'LANCHES', 200, 210)")
+        Ambiente.Consulta("Execute Imprime_Monitor_Insert 90641, 'X-BURGUER', 2, 'SEM CEBOLA', 0, 0, '" & Ponto & "', 0, 12, 0, 0, 0, '', 0, 1, 'MESAS', 0, '" & Guid.NewGuid().ToString() & "'")
+        Dim contador = CInt(Ambiente.Consulta("SELECT MAX([Contador Unico]) FROM [Monitor] WHERE [Local Impressão] = '" & Ponto & "'").Rows(0)(0))
+        Dim pedido = CInt(Ambiente.Consulta("Execute Monitor_Numero_ID").Rows(0)(0))
+        Directory.CreateDirectory(Path.Combine(Ambiente.Pasta, "C:/KDS/orderinfo"))
+
+        Dim tela = CType(FormatterServices.GetUninitializedObject(GetType(Global.Monitor.FRM_Monitor)), Global.Monitor.FRM_Monitor)
+        GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(tela, Nothing)
+        For Each campo In GetType(Global.Monitor.FRM_Monitor).GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Where(Function(f) f.DeclaringType Is GetType(Global.Monitor.FRM_Monitor) AndAlso f.FieldType Is GetType(String))
+            If campo.GetValue(tela) Is Nothing Then campo.SetValue(tela, "")
+        Next
+        Chama(tela, "InitializeComponent")
+        ' the KDS mode's settings (INI [Monitor] Caminho; the production points as the bridge lists them)
+        GetType(Global.Monitor.FRM_Monitor).GetField("kdsCaminho").SetValue(tela, "C:\KDS\")
+        GetType(Global.Monitor.FRM_Monitor).GetField("kdsTempo").SetValue(tela, 5000)
+        GetType(Global.Monitor.FRM_Monitor).GetField("local", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(tela, "'" & Ponto & "'")
+        Try
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() Chama(tela, "kdsCarrega"))
+            Assert.True(mensagens.Count = 0, String.Join(" / ", mensagens))
+            Dim xml = XDocument.Parse("<r>" & File.ReadAllText(Path.Combine(Ambiente.Pasta, "C:/KDS/orderinfo/" & pedido & ".xml")) & "</r>")
+            Dim ordem = xml.Descendants("Order").Single()
+            Assert.Equal(CStr(pedido), ordem.Element("ID").Value)
+            Dim item = ordem.Elements("Item").Single()
+            Assert.Contains("X-Burguer", item.Element("Name").Value, StringComparison.OrdinalIgnoreCase)
+            Assert.Equal("Lanches", item.Element("Category").Value, ignoreCase:=True)
+            Dim linha = Ambiente.Consulta("SELECT [Apagado], [Contador Finalização] FROM [Monitor] WHERE [Contador Unico] = " & contador).Rows(0)
+            Assert.True(CBool(linha(0)))
+            Assert.Equal(pedido, CInt(linha(1)))
         Finally
             tela.Dispose()
         End Try
