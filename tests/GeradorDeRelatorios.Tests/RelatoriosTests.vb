@@ -22,8 +22,80 @@ Public Class RelatoriosTests
                           "'SELECT [Código Loja], [NOME LOJA] FROM [Lojas] WHERE [Código Loja] >= \(#TX_LOJA#)\ AND [NOME LOJA] LIKE |ZZ LOJA%| ORDER BY [Código Loja]', 'TESTE', 'NOME LOJA')")
     End Sub
 
+    Private Const TituloNovo As String = "ZZ RELATORIO NOVO"
+
     Private Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] IN (9901, 9902, 9903); DELETE FROM [ConsultaSQL] WHERE [TituloSQL] = '" & Titulo & "'")
+        Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] IN (9901, 9902, 9903); DELETE FROM [ConsultaSQL] WHERE [TituloSQL] IN ('" & Titulo & "', '" & TituloNovo & "')")
+    End Sub
+
+    ' the message box's answer: the button with one of the texts (Yes/No as Mono names them), else OK
+    Private Shared Sub Responde(ByVal caixa As Form, ParamArray textos As String())
+        Dim botao = caixa.Controls.Cast(Of Control)().OfType(Of Button)().FirstOrDefault(Function(b) textos.Contains(b.Text.Replace("&", "")))
+        If botao IsNot Nothing Then botao.PerformClick() Else caixa.Close()
+    End Sub
+
+    ' J-045-1: a new report typed in the builder is saved (its quotes as "|", as Meus Relatórios reads it back)
+    <Fact>
+    Public Sub ConstrutorGravaNovoRelatorio()
+        ' the builder is the master user's (9999) only
+        Config.ConfigUsuarioCodigo = "9999"
+        Config.ConfigUsuarioNome = "MASTER"
+        Modulo("ConfigUsuarioCodigo", "9999")
+        Modulo("ConfigUsuarioNome", "MASTER")
+        Dim etapa As Integer = 0
+        Dim grupo As String = Nothing
+        Dim perguntas As New List(Of String)
+        Dim espera As Integer = 0
+        Dim relogio As New Timer With {.Interval = 200}
+        AddHandler relogio.Tick,
+            Sub()
+                ' a flow that went wrong ends after about 30 s instead of waiting on a window
+                espera += 1
+                If espera > 150 Then
+                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                        f.Close()
+                    Next
+                    Return
+                End If
+                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    If f.GetType().Name = "MessageBoxForm" Then
+                        Dim texto = String.Join("|", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f))))
+                        perguntas.Add(texto)
+                        If texto.Contains("mais fichas") Then Responde(f, "No", "Não") Else Responde(f, "Yes", "Sim")
+                    ElseIf f.GetType().Name = "FRM_GR_Construtor" Then
+                        Dim novo = CType(Membro(f, "btnMenuNovo"), DevExpress.XtraBars.BarItem)
+                        Select Case etapa
+                            Case 0
+                                etapa = 1
+                                f.BeginInvoke(New Action(Sub() novo.PerformClick()))
+                            Case 1
+                                etapa = 2
+                                CType(Membro(f, "txtTitulo"), Control).Text = TituloNovo
+                                CType(Membro(f, "txtSQL"), Control).Text = "SELECT [NOME LOJA] FROM [Lojas] WHERE [NOME LOJA] LIKE 'ZZ%'"
+                                CType(Membro(f, "cbExibicao"), ComboBox).SelectedIndex = 3
+                                CType(Membro(f, "cbGrupo"), ComboBox).SelectedIndex = 0
+                                grupo = CType(Membro(f, "cbGrupo"), ComboBox).Text
+                                f.BeginInvoke(New Action(Sub() novo.PerformClick()))
+                            Case 2
+                                If Not CBool(Membro(f, "VariavelGravacao")) Then
+                                    etapa = 3
+                                    f.BeginInvoke(New Action(Sub() CType(Membro(f, "btnFim"), DevExpress.XtraBars.BarItem).PerformClick()))
+                                End If
+                        End Select
+                    End If
+                Next
+            End Sub
+        relogio.Start()
+        Dim tela = Assembly045.GetType("GeradorDeRelatorios.FuncoesDados").GetMethod("TelaConstrutorRelatorio")
+        Dim ok = CBool(tela.Invoke(Nothing, {False, False}))
+        relogio.Dispose()
+
+        Assert.True(ok, String.Join(" / ", perguntas))
+        Dim linha = Ambiente.Consulta("SELECT [ConsultaSQL], [ModoExibicaoSQL], [GrupoSQL], [Operador] FROM [ConsultaSQL] WHERE [TituloSQL] = '" & TituloNovo & "'").Rows.Cast(Of DataRow)().Single()
+        Assert.Equal("SELECT [NOME LOJA] FROM [LOJAS] WHERE [NOME LOJA] LIKE |ZZ%|", CStr(linha(0)))
+        Assert.Equal(3, CInt(linha(1)))
+        Assert.Equal(grupo.ToUpper(), CStr(linha(2)))
+        Assert.Equal("MASTER", CStr(linha(3)))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -54,9 +126,18 @@ Public Class RelatoriosTests
         Dim lojas As New List(Of String)
         Dim contagem As String = Nothing, subtitulo As String = Nothing
         Dim mensagens As New List(Of String)
+        Dim espera As Integer = 0
         Dim relogio As New Timer With {.Interval = 200}
         AddHandler relogio.Tick,
             Sub()
+                ' a flow that went wrong ends after about 30 s instead of waiting on a window
+                espera += 1
+                If espera > 150 Then
+                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                        f.Close()
+                    Next
+                    Return
+                End If
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                     Select Case f.GetType().Name
                         Case "FRM_GR_Visualizador_Relatorio"
