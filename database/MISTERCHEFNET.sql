@@ -251,7 +251,8 @@ CREATE TABLE [Bairros] (
 [Código Loja] int NULL,
 [Código Bairro] int NULL,
 [Data Atualização] datetime NULL,
-[Operador] varchar(100) NULL
+[Operador] varchar(100) NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Balcao Pendente] (
@@ -513,7 +514,8 @@ CREATE TABLE [Caixas em Uso] (
 [TICKET] bit NULL DEFAULT 0,
 [Total] decimal(18,4) NULL,
 [DataProblema] datetime NULL,
-[QuantidadePendente] decimal(18,4) NULL
+[QuantidadePendente] decimal(18,4) NULL,
+[Loja] int NULL
 )
 GO
 CREATE TABLE [Cartões Bloqueados] (
@@ -556,10 +558,11 @@ CREATE TABLE [Cartões Crédito] (
 [Tipo Pagamento] bit NULL DEFAULT 0,
 [Data Atualização] datetime NULL,
 [Desconto] decimal(18,4) NULL,
-[Fechar Data Caixa] datetime NULL,
+[Fechar Data Caixa] bit NULL DEFAULT 0,
 [No Dias] int NULL,
 [Operador] varchar(100) NULL,
-[Operadora] varchar(100) NULL
+[Operadora] varchar(100) NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Cartoes Gerados] (
@@ -573,7 +576,9 @@ CREATE TABLE [Cartoes Gerados] (
 [Mesa] int NULL,
 [Pre Pago] decimal(18,4) NULL,
 [Código Cliente] int NULL,
-[Loja Cliente] decimal(18,4) NULL
+[Loja Cliente] decimal(18,4) NULL,
+[Limite] decimal(18,4) NULL,
+[Passou Portaria] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Cartões Ocorrencias] (
@@ -593,12 +598,17 @@ CREATE TABLE [Cartões Pagos] (
 [Data Caixa] datetime NULL,
 [Loja] int NULL,
 [Periodo] varchar(100) NULL,
-[Período] varchar(100) NULL
+[Período] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Nº Caixa] int NULL
 )
 GO
 CREATE TABLE [Cartões Pagos Local] (
 [Nº Caixa] int NULL,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Cartão] decimal(18,4) NULL,
+[Nº Cupom] int NULL,
+[Loja] int NULL
 )
 GO
 CREATE TABLE [cep] (
@@ -774,6 +784,10 @@ CREATE TABLE [Coletores] (
 [Data] datetime NULL,
 [Setor] varchar(100) NULL,
 [X64] bit NULL DEFAULT 0,
+[Pocket] bit NULL DEFAULT 0,
+[Hora] varchar(100) NULL,
+[Nome Garçom] varchar(100) NULL,
+[GUID] varchar(100) NULL,
 [Mesa Agrupada] varchar(100) NULL,
 [Cobrar Serviço] bit NULL DEFAULT 0,
 [Contador Inteiros] int NULL,
@@ -892,7 +906,9 @@ CREATE TABLE [Comissões Local] (
 [Entrega_Programada] bit NULL DEFAULT 0,
 [Código Vendedor] int NULL,
 [Nº Cupom] int NULL,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Nº Caixa] int NULL,
+[Loja] int NULL
 )
 GO
 CREATE TABLE [Composições] (
@@ -1120,8 +1136,8 @@ CREATE TABLE [ConfiguracaoDadosFiscaisCNFM] (
 )
 GO
 CREATE TABLE [ConfiguracaoImpostoWelsaren] (
-[Imposto] decimal(18,4) NULL DEFAULT 0,
-[CodigoLoja] int NULL DEFAULT 0
+[CodigoLoja] int NULL DEFAULT 0,
+[Imposto] decimal(18,4) NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Configurações Balcao] (
@@ -1145,7 +1161,7 @@ CREATE TABLE [Configurações Balcao] (
 [Imprimir Todos Produtos no Relançamento] bit NULL DEFAULT 0,
 [MotivoCancelamentoTouchScreen] varchar(255) NULL,
 [Não Usar Observação em Touch] bit NULL DEFAULT 0,
-[Palavra Chave Ticket 1 a 1] decimal(18,4) NULL DEFAULT 0,
+[Palavra Chave Ticket 1 a 1] varchar(100) NULL,
 [Pedir Senha Cancelamentos F8 Balcão] bit NULL DEFAULT 0,
 [Pedir Senha Cancelamentos F9 Balcão] bit NULL DEFAULT 0,
 [PedirAtendenteAgente] bit NULL DEFAULT 0,
@@ -1281,6 +1297,7 @@ CREATE TABLE [Configurações Compras] (
 )
 GO
 CREATE TABLE [Configurações Conta] (
+[ImprimeHoraConferenciaProduto] bit NULL DEFAULT 0,
 [Alertar Repique Dinheiro] varchar(100) NULL,
 [Asterisco Recebe] varchar(100) NULL,
 [Contra Vale Obrigatório] varchar(100) NULL,
@@ -1625,7 +1642,7 @@ CREATE TABLE [Configurações Multilojas] (
 [Cadastro Produtos Não Importar Promoções] int NULL DEFAULT 0,
 [Cadastro Produtos Não Importar Tributos] decimal(18,4) NULL DEFAULT 0,
 [EmailNotificacao] varchar(255) NULL,
-[EmailNotificacaoPorta] int NULL DEFAULT 0,
+[EmailNotificacaoPorta] varchar(10) NULL,
 [EmailNotificacaoRemetente] varchar(255) NULL,
 [EmailNotificacaoSSL] varchar(255) NULL,
 [EmailNotificacaoSenha] varchar(255) NULL,
@@ -1678,9 +1695,9 @@ CREATE TABLE [Configurações Periféricos] (
 [Balança Bits de Parada] varchar(100) NULL,
 [Balança Bits por Segundo] varchar(100) NULL,
 [Balança Paridade] varchar(100) NULL,
-[Balança Porta Serial] int NULL DEFAULT 0,
+[Balança Porta Serial] varchar(10) NULL,
 [CaminhoArquivoIntegracaoCatraca] text NULL,
-[CodigoEmpresaTEF] int NULL DEFAULT 0,
+[CodigoEmpresaTEF] varchar(100) NULL,
 [Controle Abertura Gaveta] int NULL DEFAULT 0,
 [Dividir Vários Cupons Para Cartão Crédito] varchar(100) NULL,
 [ECF Restaurante] varchar(100) NULL,
@@ -1803,7 +1820,7 @@ CREATE TABLE [ConfiguracoesFidelidadeWEB] (
 GO
 CREATE TABLE [ConfiguracoesSat] (
 [ImagemLogomarca] varchar(100) NULL,
-[CodigoAtivacao] int NULL DEFAULT 0,
+[CodigoAtivacao] varchar(100) NULL,
 [AssinaturaDigitalCNPJ] varchar(20) NULL,
 [SSID] int NULL DEFAULT 0,
 [codigo] float NULL DEFAULT 0,
@@ -1818,7 +1835,7 @@ CREATE TABLE [ConfiguracoesSat] (
 [proxy_user] varchar(100) NULL,
 [seg] varchar(100) NULL,
 [tipoInter] int NULL DEFAULT 0,
-[tipoLan] int NULL DEFAULT 0,
+[tipoLan] varchar(50) NULL,
 [AmbienteTestes] bit NULL DEFAULT 0,
 [ApresentarTextoLeiOlhoNoImposto] bit NULL DEFAULT 0,
 [ArquivoConfig] text NULL,
@@ -1846,8 +1863,8 @@ CREATE TABLE [ConfiguracoesSat] (
 [ProxyUsuario] varchar(100) NULL,
 [Seguranca] varchar(100) NULL,
 [Senha] varchar(100) NULL,
-[TipoInterfaceRede] int NULL DEFAULT 0,
-[VersaoLayout] int NULL DEFAULT 0
+[TipoInterfaceRede] varchar(50) NULL,
+[VersaoLayout] varchar(10) NULL
 )
 GO
 CREATE TABLE [ConfiguracoesSocioTorcedor] (
@@ -1882,8 +1899,8 @@ GO
 CREATE TABLE [Conta Corrente Assinada] (
 [Data Operação] datetime NULL,
 [Data Caixa] datetime NULL,
-[Entrada] bit NULL DEFAULT 0,
-[Saida] bit NULL DEFAULT 0,
+[Entrada] decimal(18,4) NULL DEFAULT 0,
+[Saida] decimal(18,4) NULL DEFAULT 0,
 [Saldo] decimal(18,4) NULL,
 [Nº Cupom] int NULL,
 [Nº Caixa] int NULL,
@@ -2013,7 +2030,10 @@ CREATE TABLE [Contadores] (
 [Fax] varchar(20) NULL,
 [Numero] int NULL,
 [Operador] varchar(100) NULL,
-[Telefone] varchar(20) NULL
+[Telefone] varchar(20) NULL,
+[GUID] varchar(50) NULL,
+[IBGE Cidade] varchar(100) NULL,
+[IBGE Estado] int NULL
 )
 GO
 CREATE TABLE [Contas a Pagar] (
@@ -2048,19 +2068,23 @@ CREATE TABLE [Contas a Pagar] (
 [Data Pagamento] datetime NULL,
 [Data Registro] datetime NULL,
 [Emissão Pagamento] datetime NULL,
-[Frete] decimal(18,4) NULL,
+[Frete] bit NULL DEFAULT 0,
 [IE] varchar(20) NULL,
-[Investimento] varchar(100) NULL,
-[Isenta ou nao-Tributada] bit NULL DEFAULT 0,
+[Investimento] bit NULL DEFAULT 0,
+[Isenta ou nao-Tributada] decimal(18,4) NULL,
 [Modalidade Frete] varchar(100) NULL,
 [Modelo NF] varchar(100) NULL,
 [Operador] varchar(100) NULL,
-[Outras] varchar(100) NULL,
+[Outras] decimal(18,4) NULL,
 [Serie NF] varchar(100) NULL,
 [Subserie NF] varchar(100) NULL,
 [UF] varchar(2) NULL,
 [Valor ICMS] decimal(18,4) NULL,
-[Valor Pagamento] decimal(18,4) NULL
+[Valor Pagamento] decimal(18,4) NULL,
+[Operador Delete] varchar(100) NULL,
+[Data Delete] datetime NULL,
+[Motivo Delete] varchar(255) NULL,
+[Pagamento Multiplo] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Contas Canceladas] (
@@ -2116,9 +2140,9 @@ CREATE TABLE [Contas Financeiras] (
 [DigitoVerificadorAgencia] varchar(100) NULL,
 [NomeFavorecido] varchar(100) NULL,
 [CpfCnpj] varchar(20) NULL,
-[DebitoAutomatico] decimal(18,4) NULL,
+[DebitoAutomatico] bit NULL DEFAULT 0,
 [Codigobanco] int NULL,
-[CodigoConvenio] int NULL,
+[CodigoConvenio] varchar(20) NULL,
 [Descricao] varchar(255) NULL,
 [DigitoConvenio] varchar(100) NULL,
 [DigitoVerificadorContaCorrente] varchar(100) NULL,
@@ -2160,7 +2184,9 @@ CREATE TABLE [Controle Acesso] (
 [PED] bit NULL DEFAULT 0,
 [PDV] bit NULL DEFAULT 0,
 [Retaguarda] bit NULL DEFAULT 0,
-[NFe] bit NULL DEFAULT 0
+[NFe] bit NULL DEFAULT 0,
+[Terminal] int NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Controle Tablita] (
@@ -2242,19 +2268,27 @@ CREATE TABLE [CST] (
 )
 GO
 CREATE TABLE [CST COFINS] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código CST] varchar(10) NULL,
+[Nome CST] varchar(255) NULL
 )
 GO
 CREATE TABLE [CST COFINS ENTRADA] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código CST] varchar(10) NULL,
+[Nome CST] varchar(255) NULL
 )
 GO
 CREATE TABLE [CST PIS] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código CST] varchar(10) NULL,
+[Nome CST] varchar(255) NULL
 )
 GO
 CREATE TABLE [CST PIS ENTRADA] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código CST] varchar(10) NULL,
+[Nome CST] varchar(255) NULL
 )
 GO
 CREATE TABLE [DAV_EMITIDOS] (
@@ -2289,7 +2323,12 @@ CREATE TABLE [Descontos] (
 )
 GO
 CREATE TABLE [Descontos Local] (
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Nº Cupom] int NULL,
+[Nº Caixa] int NULL,
+[Loja] int NULL,
+[Valor Desconto] decimal(18,4) NULL,
+[Código Validador] int NULL
 )
 GO
 CREATE TABLE [Descontos Subgrupos] (
@@ -2530,7 +2569,11 @@ CREATE TABLE [ECF Log] (
 [CreditoICMS] decimal(18,4) NULL,
 [BaseCalcCOFINS] decimal(18,4) NULL,
 [MovimentaEstoque] decimal(18,4) NULL,
-[GuidVenda] varchar(50) NULL
+[GuidVenda] varchar(50) NULL,
+[Nº Cupom] int NULL,
+[Data Caixa] datetime NULL,
+[Loja] int NULL,
+[Protocolo_NFe] varchar(100) NULL
 )
 GO
 CREATE TABLE [ECF Log Local] (
@@ -2618,7 +2661,10 @@ CREATE TABLE [ECF Log Local] (
 [Ticket] decimal(18,4) NULL,
 [ContraVale] varchar(100) NULL,
 [Assinada] varchar(100) NULL,
-[Cortesia] varchar(100) NULL
+[Cortesia] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Data Caixa] datetime NULL,
+[Loja] int NULL
 )
 GO
 CREATE TABLE [ECFs] (
@@ -2710,6 +2756,7 @@ CREATE TABLE [EstadosCv0909] (
 )
 GO
 CREATE TABLE [Estoque] (
+[Desabilitar Acréscimo em Itens Delivery] bit NULL DEFAULT 0,
 [Subgrupo] varchar(100) NULL,
 [Background LC] int NULL,
 [Foreground LC] int NULL,
@@ -2949,7 +2996,9 @@ CREATE TABLE [Estoque Cadastro] (
 [Quantidade Contada] decimal(18,4) NULL,
 [SubGrupo] varchar(100) NULL,
 [Unidade] varchar(100) NULL,
-[Valor] decimal(18,4) NULL
+[Valor] decimal(18,4) NULL,
+[Operador] varchar(100) NULL,
+[Data Atualização] datetime NULL
 )
 GO
 CREATE TABLE [EstoqueCOFINS] (
@@ -3151,7 +3200,9 @@ CREATE TABLE [Formas de Pagamento] (
 [Plano de Contas 2] varchar(100) NULL,
 [Loja] int NULL,
 [Código Forma Pagamento] int NULL,
-[Operador] varchar(100) NULL
+[Operador] varchar(100) NULL,
+[Conta p/ Depósito] int NULL,
+[Data Atualização] datetime NULL
 )
 GO
 CREATE TABLE [FormasDePagamentoECF] (
@@ -3188,7 +3239,8 @@ CREATE TABLE [Fornecedores] (
 [Data Atualização] datetime NULL,
 [Endereço] varchar(255) NULL,
 [Observação] varchar(255) NULL,
-[País] varchar(100) NULL
+[País] varchar(100) NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [FTP] (
@@ -3197,7 +3249,9 @@ CREATE TABLE [FTP] (
 [Data Inicio] datetime NULL,
 [Data Termino] datetime NULL,
 [Erro Ftp] varchar(255) NULL,
-[Porta] int NULL
+[Porta] int NULL,
+[Arquivo] varchar(255) NULL,
+[Status] int NULL
 )
 GO
 CREATE TABLE [Funcionários] (
@@ -3272,14 +3326,26 @@ CREATE TABLE [G-ECF Comandos] (
 [Servidor G-ECF] varchar(100) NULL,
 [Finalizado] bit NULL DEFAULT 0,
 [Funcao] varchar(100) NULL,
-[Nº Cupom] int NULL
+[Nº Cupom] int NULL,
+[Data/Hora] datetime NULL,
+[Conexao] varchar(255) NULL,
+[TEF] bit NULL DEFAULT 0,
+[Contra Vale] bit NULL DEFAULT 0,
+[Conta] bit NULL DEFAULT 0,
+[Tipo TEF] varchar(255) NULL,
+[Vinculado] bit NULL DEFAULT 0,
+[Nome Gerencial] varchar(255) NULL,
+[RecebimentoIniciadoNaComanda] bit NULL DEFAULT 0,
+[GuidVenda] varchar(255) NULL,
+[TefPorDll] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [G-ECF Configurações] (
 [Porta ECF] int NULL DEFAULT 0,
 [Série Ecf] varchar(100) NULL,
 [CNPJ_ECF] varchar(20) NULL,
-[Modelo ECF] varchar(100) NULL
+[Modelo ECF] varchar(100) NULL,
+[Modelo Gaveta] varchar(100) NULL
 )
 GO
 CREATE TABLE [G-ECF Dados] (
@@ -3359,6 +3425,7 @@ CREATE TABLE [Grupo Subgrupo] (
 [Data Atualização] datetime NULL,
 [Operador] varchar(100) NULL,
 [CodigoFase] int NULL,
+[GUID] varchar(50) NULL,
 CONSTRAINT [PK_Grupo Subgrupo] PRIMARY KEY ([Código], [Loja])
 )
 GO
@@ -3376,7 +3443,7 @@ GO
 CREATE TABLE [IBGE UF] (
 [Codigo IBGE] int NULL,
 [Sigla UF] varchar(2) NULL,
-[NOME UF] varchar(2) NULL
+[NOME UF] varchar(50) NULL
 )
 GO
 CREATE TABLE [HistoricoMovimentacaoEstoque] (
@@ -3640,7 +3707,7 @@ CREATE TABLE [Lojas] (
 [propria] bit NULL DEFAULT 0,
 [IBGE Estado] decimal(18,4) NULL,
 [usa_fli] bit NULL DEFAULT 0,
-[CRC_Contador] int NULL,
+[CRC_Contador] varchar(100) NULL,
 [ID_MODELOLOJA] varchar(50) NULL,
 [Central] bit NULL DEFAULT 0,
 [Ultimo Envio] datetime NULL,
@@ -3788,6 +3855,7 @@ CREATE TABLE [Mapa Resumo] (
 [R] varchar(100) NULL,
 [Código Loja] int NULL,
 [Versao] int NULL,
+[GUID] varchar(50) NULL,
 CONSTRAINT [PK_Mapa Resumo] PRIMARY KEY ([ID])
 )
 GO
@@ -4007,7 +4075,8 @@ CREATE TABLE [Motivos Cancelamento] (
 [Reserva] varchar(100) NULL,
 [Situação] varchar(100) NULL,
 [Código Cancelamento] int NULL,
-[Data Atualização] datetime NULL
+[Data Atualização] datetime NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Motivos Pontos Franquia] (
@@ -4019,11 +4088,13 @@ CREATE TABLE [Motivos Pontos Franquia] (
 [Codigo] float NULL,
 [Maximo] bit NULL DEFAULT 0,
 [Pesquisa] varchar(100) NULL,
-[Busca Rapida] decimal(18,4) NULL
+[Busca Rapida] decimal(18,4) NULL,
+[Data Atualização] datetime NULL
 )
 GO
 CREATE TABLE [Movimentação] (
 [MESA] int NULL,
+[Nome Cliente] varchar(100) NULL,
 [Nº Cupom Entrega] int NULL,
 [Nº Cupom Entrega central] int NULL,
 [PagamentoAlteradoCentralEntrega] bit NULL DEFAULT 0,
@@ -4159,7 +4230,7 @@ CREATE TABLE [Movimentação] (
 [Composição] varchar(100) NULL,
 [Setor] varchar(100) NULL,
 [Controle] int NULL,
-[Troco] decimal(18,4) NULL,
+[Troco] varchar(100) NULL,
 [Baixa de Estoque] bit NULL DEFAULT 0,
 [ECF] varchar(100) NULL,
 [AdicionalMinimol] decimal(18,4) NULL,
@@ -4220,26 +4291,26 @@ CREATE TABLE [NFCeNaoProcessada] (
 )
 GO
 CREATE TABLE [NFe] (
-[ImpressaoRetratoDanfe] varchar(100) NULL,
-[Homologacao] varchar(100) NULL,
+[ImpressaoRetratoDanfe] bit NULL DEFAULT 0,
+[Homologacao] bit NULL DEFAULT 0,
 [VersaoEmissor] varchar(10) NULL,
 [VersaoLayout] varchar(10) NULL,
 [NaturezaOp] varchar(100) NULL,
 [VENDA] varchar(100) NULL,
-[AssinarXMLNFe] text NULL,
+[AssinarXMLNFe] bit NULL DEFAULT 0,
 [CaminhoRetorno] varchar(255) NULL,
 [CaminhoBackup] varchar(255) NULL,
 [CaminhoErro] varchar(255) NULL,
-[Homologacao_NFCe] varchar(100) NULL,
-[AssinarXML_NFCe] text NULL,
-[ProcessamentoSincrono_NFCe] varchar(100) NULL,
-[IndicadorPresencialDomicilioTelaEnrtega_NFCe] varchar(100) NULL,
-[ValidarNCM_NFCe] varchar(100) NULL,
-[SincronizarRelogio_NFCe] varchar(100) NULL,
+[Homologacao_NFCe] bit NULL DEFAULT 0,
+[AssinarXML_NFCe] bit NULL DEFAULT 0,
+[ProcessamentoSincrono_NFCe] bit NULL DEFAULT 0,
+[IndicadorPresencialDomicilioTelaEnrtega_NFCe] bit NULL DEFAULT 0,
+[ValidarNCM_NFCe] bit NULL DEFAULT 0,
+[SincronizarRelogio_NFCe] bit NULL DEFAULT 0,
 [NumeroSerie_NFCe] int NULL,
 [URL_Servico_FM_NFCe] varchar(255) NULL,
-[ApresentarTextoLeiOlhoNoImposto_NFe] varchar(255) NULL,
-[ApresentarTextoLeiOlhoNoImposto_NFCe] varchar(255) NULL,
+[ApresentarTextoLeiOlhoNoImposto_NFe] bit NULL DEFAULT 0,
+[ApresentarTextoLeiOlhoNoImposto_NFCe] bit NULL DEFAULT 0,
 [NumeroNotaAtual_NFCe] int NULL,
 [Serie] varchar(50) NULL,
 [NomeCertificado] varchar(100) NULL,
@@ -4476,7 +4547,8 @@ CREATE TABLE [Operacao Central de Entrega] (
 )
 GO
 CREATE TABLE [Operadoras] (
-[ID_OPERADORA] int NULL
+[ID_OPERADORA] int NULL,
+[NOME_OPERADORA] varchar(100) NULL
 )
 GO
 CREATE TABLE [ORCAMENTO] (
@@ -4989,7 +5061,8 @@ CREATE TABLE [Plano de Contas] (
 [Percentual Esperado] decimal(18,4) NULL,
 [Operador] varchar(100) NULL,
 [Tp] varchar(100) NULL,
-[Data Atualização] datetime NULL
+[Data Atualização] datetime NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Poduto Marketing] (
@@ -5623,11 +5696,14 @@ CREATE TABLE [Status Impressão] (
 )
 GO
 CREATE TABLE [StatusEntrega] (
-[Cliente] varchar(100) NULL
+[Cliente] varchar(100) NULL,
+[Pedido] int NULL,
+[Terminal] int NULL
 )
 GO
 CREATE TABLE [StatusMesa] (
-[Terminal] int NULL
+[Terminal] int NULL,
+[Mesa] int NULL
 )
 GO
 CREATE TABLE [Subgrupos Desconto] (
@@ -5748,10 +5824,12 @@ CREATE TABLE [Tickets] (
 [Tipo Pagamento] bit NULL DEFAULT 0,
 [Data Atualização] datetime NULL,
 [Desconto] decimal(18,4) NULL,
-[Dia da Semana] int NULL,
+[Dia da Semana] varchar(20) NULL,
 [No Dias] int NULL,
 [Operador] varchar(100) NULL,
-[Taxa Bancária] decimal(18,4) NULL
+[Taxa Bancária] decimal(18,4) NULL,
+[Loja] int NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [TimesFutebol] (
@@ -5931,6 +6009,9 @@ CONSTRAINT [PK_Unidades] PRIMARY KEY ([id])
 GO
 CREATE TABLE [Vendas Especiais] (
 [Mesa] int NULL,
+[Terminal] int NULL,
+[ContadorUnicoMovimentacao] int NULL,
+[Quantidade] decimal(18,4) NULL,
 [Cupom Entrega] varchar(100) NULL,
 [Cupom Balcão] varchar(100) NULL,
 [Encerrado] bit NULL DEFAULT 0,
@@ -6259,57 +6340,73 @@ AS
 UPDATE [Area_Loja] SET [NOME_AREA] = @NOME_AREA, [Operador] = @Operador WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Bairros_Carrega_Grade]
-@p1 decimal(18,4) = NULL
+@Loja int = 0
 AS
-SELECT * FROM [Bairros]
+-- @Loja 0: the neighbourhoods of every store
+SELECT B.[Código Bairro], B.[Bairro], L.[NOME LOJA] AS [Loja Atendente], B.[Código Loja], B.[Operador], B.[Data Atualização]
+FROM [Bairros] B LEFT JOIN [Lojas] L ON L.[Código Loja] = B.[Código Loja]
+WHERE ISNULL(@Loja, 0) = 0 OR B.[Código Loja] = @Loja
+ORDER BY B.[Bairro]
 GO
 CREATE PROCEDURE [Bairros_Delete_Registro]
-@Código_Bairro int = NULL
+@CodigoBairro int = NULL
 AS
-DELETE FROM [Bairros] WHERE [Código Bairro] = @Código_Bairro
+DELETE FROM [Bairros] WHERE [Código Bairro] = @CodigoBairro
 GO
 CREATE PROCEDURE [Bairros_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Bairros]
+SELECT B.[Código Bairro], B.[Bairro], L.[NOME LOJA] AS [Loja Atendente], B.[Código Loja], B.[Operador], B.[Data Atualização]
+FROM [Bairros] B LEFT JOIN [Lojas] L ON L.[Código Loja] = B.[Código Loja]
+WHERE (@Pesquisa = 'Código Bairro' AND B.[Código Bairro] = @BuscaRapida)
+   OR (@Pesquisa = 'Loja Atendente' AND B.[Código Loja] = @BuscaRapida)
+ORDER BY B.[Bairro]
 GO
 CREATE PROCEDURE [Bairros_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
-@Codigo varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Bairros]
+SELECT B.[Código Bairro], B.[Bairro], L.[NOME LOJA] AS [Loja Atendente], B.[Código Loja], B.[Operador], B.[Data Atualização]
+FROM [Bairros] B LEFT JOIN [Lojas] L ON L.[Código Loja] = B.[Código Loja]
+WHERE (@Pesquisa = 'Bairro' AND B.[Bairro] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Operador' AND B.[Operador] LIKE @BuscaRapida)
+ORDER BY B.[Bairro]
 GO
 CREATE PROCEDURE [Bairros_Inserir_Registro]
-@Bairro varchar(255) = NULL,
-@NomeLojaAtendente decimal(18,4) = NULL,
-@Operador varchar(255) = NULL,
-@GUID varchar(255) = NULL
+@Bairro varchar(100) = NULL,
+@CodigoLojaAtendente int = NULL,
+@Operador varchar(100) = NULL,
+@GUID varchar(50) = NULL
 AS
-INSERT INTO [Bairros] ([Bairro], [Operador]) VALUES (@Bairro, @Operador)
+DECLARE @CodigoBairro int
+SELECT @CodigoBairro = ISNULL(MAX([Código Bairro]), 0) + 1 FROM [Bairros]
+INSERT INTO [Bairros] ([Código Bairro], [Bairro], [Código Loja], [Operador], [Data Atualização], [GUID])
+VALUES (@CodigoBairro, @Bairro, @CodigoLojaAtendente, @Operador, GETDATE(), @GUID)
 GO
 CREATE PROCEDURE [Bairros_Seleciona_Lojas]
 AS
-SELECT * FROM [Bairros]
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja] FROM [Lojas] ORDER BY [NOME LOJA]
 GO
 CREATE PROCEDURE [Bairros_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL
+@CodigoBairro int = NULL
 AS
-SELECT * FROM [Bairros]
+SELECT * FROM [Bairros] WHERE [Código Bairro] = @CodigoBairro
 GO
 CREATE PROCEDURE [Bairros_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Bairros]
+SELECT * FROM [Bairros] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Bairros_Update_Registro]
-@Bairro varchar(255) = NULL,
-@NomeLojaAtendente decimal(18,4) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Código_Bairro int = NULL
+@Bairro varchar(100) = NULL,
+@CodigoLojaAtendente int = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@CodigoBairro int = NULL
 AS
-UPDATE [Bairros] SET [Bairro] = @Bairro, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Código Bairro] = @Código_Bairro
+UPDATE [Bairros] SET [Bairro] = @Bairro, [Código Loja] = @CodigoLojaAtendente, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador
+WHERE [Código Bairro] = @CodigoBairro
 GO
 CREATE PROCEDURE [BAIXA_ESTOQUE_COMODATO]
 @CodigoPedido varchar(255) = NULL,
@@ -6403,8 +6500,10 @@ AS
 SELECT * FROM [Cadastro Portaria] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Infos_Cartao]
+@Cartao decimal(18,4) = NULL
 AS
-SELECT * FROM [Cadastro Portaria]
+SELECT [Cartão], [Nome Cliente], [Homem], [consumação] AS [Consumação], [Valor Consumação], [Valor Consumação Homem], [Valor Consumação Mulher], [Limite], [Passou Portaria], [Código Cliente], [Loja Cliente], [Mesa], [Pre Pago]
+FROM [Cartoes Gerados] WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Update_Cartao_Gerado]
 @Cartao decimal(18,4) = NULL,
@@ -6457,8 +6556,9 @@ AS
 SELECT * FROM [Cadastro Ruas]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Deleta_Registro]
+@Contador int = NULL
 AS
-DELETE FROM [Cadastro Ruas]
+DELETE FROM [Cadastro Ruas] WHERE [Contador] = @Contador
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Filtra_Grade_Numero]
 @Pesquisa varchar(255) = NULL,
@@ -6502,63 +6602,82 @@ AS
 INSERT INTO [Caixa XML Enviado] ([Data], [Weekly], [Loja]) VALUES (@Envio, @Weekly, @Loja)
 GO
 CREATE PROCEDURE [CaixasemUso_Select]
-@p1 varchar(255) = NULL
 AS
-SELECT * FROM [Caixas em Uso]
+SELECT [Nome Caixa], [Numero Caixa], [Data Caixa], [Em Processo], [Loja] FROM [Caixas em Uso] ORDER BY [Numero Caixa]
 GO
 CREATE PROCEDURE [Carrega_CFOP]
-@p1 decimal(18,4) = NULL
+@Interestadual bit = 0,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [CFOP]
+-- @Interestadual 1: the interstate CFOP of each operation; @Filtro: text the CFOP's name contains
+SELECT CASE WHEN @Interestadual = 1 THEN [CodigoCFOPInterestadual] ELSE [Código CFOP] END AS [Código CFOP], [Nome CFOP]
+FROM [CFOP] WHERE (@Interestadual = 0 OR [CodigoCFOPInterestadual] IS NOT NULL) AND (ISNULL(@Filtro, '') = '' OR [Nome CFOP] LIKE '%' + @Filtro + '%')
+ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Cartoes_Credito_Carrega_Grade]
-AS
-SELECT * FROM [Cartões Crédito]
-GO
-CREATE PROCEDURE [Cartoes_Credito_Delete_Registro]
-@Código_Cartão decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Cartões Crédito] WHERE [Código Cartão] = @Código_Cartão AND [Loja] = @Loja
+SELECT [Código Cartão], [Nome Cartão], [No Dias], [Desconto], [Fechar Data Caixa], [Tipo Cartão], [Operador], [Data Atualização], [Operadora], [OperadoraCartao], [Loja]
+FROM [Cartões Crédito] WHERE [Loja] = @Loja ORDER BY [Nome Cartão]
+GO
+CREATE PROCEDURE [Cartoes_Credito_Delete_Registro]
+@CodigoCartao decimal(18,4) = NULL,
+@Loja int = NULL
+AS
+DELETE FROM [Cartões Crédito] WHERE [Código Cartão] = @CodigoCartao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Credito_Filtra_Grade_Numerico]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cartões Crédito] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Cartão], [Nome Cartão], [No Dias], [Desconto], [Fechar Data Caixa], [Tipo Cartão], [Operador], [Data Atualização], [Operadora], [OperadoraCartao], [Loja]
+FROM [Cartões Crédito]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Código Cartão' AND [Código Cartão] = @BuscaRapida)
+  OR (@Pesquisa = 'No de Dias' AND [No Dias] = @BuscaRapida)
+  OR (@Pesquisa = 'Desconto' AND [Desconto] = @BuscaRapida))
+ORDER BY [Nome Cartão]
 GO
 CREATE PROCEDURE [Cartoes_Credito_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cartões Crédito] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Cartão], [Nome Cartão], [No Dias], [Desconto], [Fechar Data Caixa], [Tipo Cartão], [Operador], [Data Atualização], [Operadora], [OperadoraCartao], [Loja]
+FROM [Cartões Crédito]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Nome Cartão' AND [Nome Cartão] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida))
+ORDER BY [Nome Cartão]
 GO
 CREATE PROCEDURE [Cartoes_Credito_Seleciona_Registro]
-@Codigo float = NULL,
+@CodigoCartao decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cartões Crédito] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Cartões Crédito] WHERE [Código Cartão] = @CodigoCartao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Credito_Seleciona_Registro_GUID]
-@Codigo float = NULL,
+@GUID varchar(50) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cartões Crédito] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Cartões Crédito] WHERE [GUID] = @GUID AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Credito_Update_Registro]
-@nome_cartão varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@NDias decimal(18,4) = NULL,
-@DescontoOperadora decimal(18,4) = NULL,
-@DataBaseada bit = NULL,
-@Código_Cartão decimal(18,4) = NULL,
+@NomeCartao varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NumeroDias int = NULL,
+@Desconto decimal(18,4) = NULL,
+@FecharDataCaixa bit = NULL,
+@CodigoCartao decimal(18,4) = NULL,
 @Loja int = NULL,
-@tipo_cartão varchar(255) = NULL
+@TipoCartao varchar(100) = NULL,
+@Operadora varchar(100) = NULL,
+@OperadoraCartao decimal(18,4) = NULL
 AS
-UPDATE [Cartões Crédito] SET [nome cartão] = @nome_cartão, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [tipo cartão] = @tipo_cartão WHERE [Código Cartão] = @Código_Cartão AND [Loja] = @Loja
+UPDATE [Cartões Crédito] SET [Nome Cartão] = @NomeCartao, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [No Dias] = @NumeroDias, [Desconto] = @Desconto, [Fechar Data Caixa] = @FecharDataCaixa, [Tipo Cartão] = @TipoCartao, [Operadora] = @Operadora, [OperadoraCartao] = @OperadoraCartao
+WHERE [Código Cartão] = @CodigoCartao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Gerados_Seleciona]
 AS
@@ -6660,21 +6779,29 @@ AS
 SELECT * FROM [Clientes]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Grade]
-@LojaPesquisa decimal(18,4) = NULL,
-@Operador varchar(255) = NULL,
-@x01ListaLojas varchar(255) = NULL
+@LojaPesquisa int = 0,
+@CodigoOperador int = NULL,
+@ListaLojas varchar(255) = NULL
 AS
-SELECT * FROM [Clientes]
+-- @LojaPesquisa 0: the clients of the stores listed in @ListaLojas (the operator's stores; '' every store)
+-- unused: @CodigoOperador (the operator's stores come in @ListaLojas)
+SELECT [Código Cliente], [Nome Cliente], [DDD], [Telefone], [Estado], [Cidade], [Loja], [Endereço], [Bairro], [CPF], [CNPJ] FROM [Clientes]
+WHERE (( ISNULL(@LojaPesquisa, 0) = 0 AND (ISNULL(@ListaLojas, '') = '' OR CHARINDEX(',' + CAST([Loja] AS varchar(20)) + ',', ',' + @ListaLojas + ',') > 0))
+  OR [Loja] = @LojaPesquisa)
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Tipo]
-@Loja int = NULL
+@Loja int = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT DISTINCT [TipoCliente] AS [Tipo Cliente] FROM [Clientes] WHERE [Loja] = @Loja AND [TipoCliente] IS NOT NULL AND (ISNULL(@Filtro, '') = '' OR CAST([TipoCliente] AS varchar(20)) LIKE '%' + @Filtro + '%') ORDER BY [TipoCliente]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Tipo_Rua]
-@p1 decimal(18,4) = NULL
+@Tipo int = 0,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Clientes]
+-- @Tipo 0: every street type
+SELECT DISTINCT [TIPO] AS [Tipo] FROM [Cadastro Ruas] WHERE [TIPO] IS NOT NULL AND (ISNULL(@Tipo, 0) = 0 OR [TIPO] = @Tipo) AND (ISNULL(@Filtro, '') = '' OR CAST([TIPO] AS varchar(20)) LIKE '%' + @Filtro + '%') ORDER BY [TIPO]
 GO
 CREATE PROCEDURE [Clientes_Delete_Registro]
 @Codigo int = NULL,
@@ -6699,28 +6826,64 @@ AS
 SELECT * FROM [Clientes] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente)
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Codigo]
-@Código_Cliente int = NULL,
-@Cliente varchar(255) = NULL,
-@Loja int = NULL,
-@ConfigLoja decimal(18,4) = NULL,
-@Operador varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@CodigoCliente int = NULL,
+@LojaPesquisa int = 0,
+@CodigoOperador int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @LojaPesquisa 0: every store
+-- unused: @Pesquisa (the only numeric criterion is Código Cliente), @CodigoOperador (the store is chosen in @LojaPesquisa)
+SELECT [Código Cliente], [Nome Cliente], [DDD], [Telefone], [Estado], [Cidade], [Loja], [Endereço], [Bairro], [CPF], [CNPJ] FROM [Clientes]
+WHERE [Código Cliente] = @CodigoCliente AND (ISNULL(@LojaPesquisa, 0) = 0 OR [Loja] = @LojaPesquisa)
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Data]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL,
-@LojaPesquisa decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@Data datetime = NULL,
+@LojaPesquisa int = 0,
+@CodigoOperador int = NULL
 AS
-SELECT * FROM [Clientes]
+-- @LojaPesquisa 0: every store
+-- unused: @CodigoOperador (the store is chosen in @LojaPesquisa)
+SELECT [Código Cliente], [Nome Cliente], [DDD], [Telefone], [Estado], [Cidade], [Loja], [Endereço], [Bairro], [CPF], [CNPJ] FROM [Clientes]
+WHERE (ISNULL(@LojaPesquisa, 0) = 0 OR [Loja] = @LojaPesquisa)
+AND ((@Pesquisa = 'Data Atualização' AND [Data Atualização] >= @Data AND [Data Atualização] < DATEADD(day, 1, @Data))
+  OR (@Pesquisa = 'Data Nascimento' AND MONTH([Data Nascimento]) = MONTH(@Data) AND DAY([Data Nascimento]) = DAY(@Data)))
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
-@LojaPesquisa decimal(18,4) = NULL,
-@Operador varchar(255) = NULL
+@LojaPesquisa int = 0,
+@CodigoOperador int = NULL
 AS
-SELECT * FROM [Clientes]
+-- @LojaPesquisa 0: every store
+-- unused: @CodigoOperador (the store is chosen in @LojaPesquisa)
+SELECT [Código Cliente], [Nome Cliente], [DDD], [Telefone], [Estado], [Cidade], [Loja], [Endereço], [Bairro], [CPF], [CNPJ] FROM [Clientes]
+WHERE (ISNULL(@LojaPesquisa, 0) = 0 OR [Loja] = @LojaPesquisa)
+AND CASE @Pesquisa
+  WHEN 'Bairro' THEN [Bairro]
+  WHEN 'Cartão de Crédito' THEN [Cartão de Crédito]
+  WHEN 'CEP' THEN [CEP]
+  WHEN 'Cidade' THEN [Cidade]
+  WHEN 'CPF' THEN [CPF]
+  WHEN 'CNPJ' THEN [CNPJ]
+  WHEN 'DDD' THEN [DDD]
+  WHEN 'E-mail' THEN [e-mail]
+  WHEN 'Endereço' THEN [Endereço]
+  WHEN 'Estado' THEN [Estado]
+  WHEN 'Fax' THEN [Fax]
+  WHEN 'Inscrição Estadual' THEN [Inscrição Estadual]
+  WHEN 'Nº Cartão' THEN [Nº Cartão]
+  WHEN 'Nome Cliente' THEN [Nome Cliente]
+  WHEN 'Observação' THEN [Observação]
+  WHEN 'Operador' THEN [Operador]
+  WHEN 'RG' THEN [RG]
+  WHEN 'Telefone' THEN [Telefone]
+  WHEN 'Tipo' THEN CAST([Tipo] AS varchar(20))
+  WHEN 'Código Externo' THEN CAST([Código Externo] AS varchar(20))
+END LIKE @BuscaRapida
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Inserir_Registro]
 @Nome_Cliente_1 varchar(255) = NULL,
@@ -6876,10 +7039,10 @@ AS
 SELECT * FROM [Clientes] WHERE (@CodigoLoja IS NULL OR [Código Loja] = @CodigoLoja)
 GO
 CREATE PROCEDURE [Clientes_Seleciona_Registro]
-@Codigo int = NULL,
+@CodigoCliente int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Clientes] WHERE [Código Cliente] = @CodigoCliente AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Clientes_Seleciona_Registro_GUID]
 @Gid varchar(255) = NULL,
@@ -7062,106 +7225,136 @@ CREATE PROCEDURE [Coletores_Insert]
 @p8 bit = NULL,
 @p9 bit = NULL
 AS
-INSERT INTO [Coletores] ([Coletor]) VALUES (@Coletor)
+INSERT INTO [Coletores] ([Coletor], [Código Garçom], [Hora], [Nome Garçom], [Setor], [GUID], [Data], [Pocket], [X64]) VALUES (@Crt, @txt, @ToLongTimeString, @Coletor, @Loja, @GUID, @ToShortDateString, @p8, @p9)
 GO
 CREATE PROCEDURE [Coletores_Select]
 @numeroCNPJ decimal(18,4) = NULL,
 @p2 varchar(255) = NULL
 AS
-SELECT * FROM [Coletores]
+-- unused: @p2 (its callers pass '')
+SELECT * FROM [Coletores] WHERE [Coletor] = @numeroCNPJ
 GO
 CREATE PROCEDURE [Coletores_Total]
-@Pocket bit = NULL
+@Pocket bit = NULL,
+@X64 bit = NULL
 AS
-SELECT * FROM [Coletores]
+SELECT COUNT(*) AS [Contador] FROM [Coletores] WHERE ([Pocket] = 1 AND @Pocket = 1) OR ([X64] = 1 AND @X64 = 1)
 GO
 CREATE PROCEDURE [ComboProduto_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+SELECT [codigo] AS [Codigo], [Descricao], [ValorDesconto] FROM [Combo] WHERE [Código Loja] = @Loja ORDER BY [codigo]
 GO
 CREATE PROCEDURE [ComboProduto_Carrega_Grade_ProdutosSubGrupo]
-@CodigoComboEdicao decimal(18,4) = NULL,
-@codigoSubGrupo int = NULL,
-@Código_Loja int = NULL
+@CodigoCombo int = NULL,
+@CodigoSubGrupo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+-- the subgroup's products, selecionado when the combo holds them
+SELECT CAST(CASE WHEN EXISTS (SELECT 1 FROM [ComboEstoque] CE WHERE CE.[CODIGOCOMBO] = @CodigoCombo AND CE.[CodigoSubGrupo] = @CodigoSubGrupo AND CE.[CODIGOLOJA] = @Loja AND CE.[CodigoEstoque] = E.[Código Produto]) THEN 1 ELSE 0 END AS bit) AS [selecionado],
+E.[Código Produto] AS [Codigo], E.[Nome Produto] AS [Descricao]
+FROM [Estoque] E INNER JOIN [Grupo Subgrupo] G ON G.[Descrição] = E.[Subgrupo] AND G.[Loja] = E.[Loja]
+WHERE G.[Código] = @CodigoSubGrupo AND E.[Loja] = @Loja
+ORDER BY E.[Nome Produto]
 GO
 CREATE PROCEDURE [ComboProduto_Carrega_Grade_SubGrupos]
-@CodigoComboEdicao varchar(255) = NULL
+@CodigoCombo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+SELECT C.[CodigoSubGrupo], G.[Descrição] AS [DescricaoSubGrupo], C.[QuantidadeItens]
+FROM [ComboSubgrupo] C LEFT JOIN [Grupo Subgrupo] G ON G.[Código] = C.[CodigoSubGrupo] AND G.[Loja] = C.[CODIGOLOJA]
+WHERE C.[CODIGOCOMBO] = @CodigoCombo AND C.[CODIGOLOJA] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Copiar_Combo_Lojas]
-@codigo float = NULL,
-@Código_Loja int = NULL,
-@dsLojas varchar(255) = NULL
+@CodigoCombo int = NULL,
+@LojaOrigem int = NULL,
+@LojaDestino int = NULL
 AS
-SELECT * FROM [Combo] WHERE (@codigo IS NULL OR [codigo] = @codigo) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+-- the combo, its subgroups and products copied under the same code to the other store
+DELETE FROM [ComboEstoque] WHERE [CODIGOCOMBO] = @CodigoCombo AND [CODIGOLOJA] = @LojaDestino
+DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = @CodigoCombo AND [CODIGOLOJA] = @LojaDestino
+DELETE FROM [Combo] WHERE [codigo] = @CodigoCombo AND [Código Loja] = @LojaDestino
+INSERT INTO [Combo] ([codigo], [Código Loja], [Descricao], [ValorDesconto], [Operador], [DataAtualizacao])
+SELECT [codigo], @LojaDestino, [Descricao], [ValorDesconto], [Operador], GETDATE() FROM [Combo] WHERE [codigo] = @CodigoCombo AND [Código Loja] = @LojaOrigem
+INSERT INTO [ComboSubgrupo] ([CODIGOCOMBO], [CodigoSubGrupo], [CODIGOLOJA], [QuantidadeItens])
+SELECT [CODIGOCOMBO], [CodigoSubGrupo], @LojaDestino, [QuantidadeItens] FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = @CodigoCombo AND [CODIGOLOJA] = @LojaOrigem
+INSERT INTO [ComboEstoque] ([CODIGOCOMBO], [CodigoSubGrupo], [CODIGOLOJA], [CodigoEstoque], [Data Atualização])
+SELECT [CODIGOCOMBO], [CodigoSubGrupo], @LojaDestino, [CodigoEstoque], GETDATE() FROM [ComboEstoque] WHERE [CODIGOCOMBO] = @CodigoCombo AND [CODIGOLOJA] = @LojaOrigem
 GO
 CREATE PROCEDURE [ComboProduto_Delete_Registro]
-@codigo float = NULL,
-@Código_Loja int = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Combo] WHERE [codigo] = @codigo AND [Código Loja] = @Código_Loja
+DELETE FROM [ComboEstoque] WHERE [CODIGOCOMBO] = @Codigo AND [CODIGOLOJA] = @Loja
+DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = @Codigo AND [CODIGOLOJA] = @Loja
+DELETE FROM [Combo] WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Delete_Subgrupos]
-@codigo float = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Combo] WHERE [codigo] = @codigo
+DELETE FROM [ComboEstoque] WHERE [CODIGOCOMBO] = @Codigo AND [CODIGOLOJA] = @Loja
+DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = @Codigo AND [CODIGOLOJA] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Filtra_Grade_Codigo]
-@BuscaRapida decimal(18,4) = NULL,
-@Código_Loja int = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+SELECT [codigo] AS [Codigo], [Descricao], [ValorDesconto] FROM [Combo] WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Filtra_Grade_Descricao]
-@BuscaRapida varchar(255) = NULL,
-@Código_Loja int = NULL
+@Descricao varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo]
+SELECT [codigo] AS [Codigo], [Descricao], [ValorDesconto] FROM [Combo] WHERE [Descricao] LIKE @Descricao AND [Código Loja] = @Loja ORDER BY [codigo]
 GO
 CREATE PROCEDURE [ComboProduto_Inserir_Registro]
-@Código_Loja int = NULL,
+@Loja int = NULL,
 @Descricao varchar(255) = NULL,
 @ValorDesconto decimal(18,4) = NULL,
-@Operador varchar(255) = NULL
+@Operador varchar(100) = NULL
 AS
-INSERT INTO [Combo] ([Código Loja], [Descricao], [ValorDesconto], [Operador]) VALUES (@Código_Loja, @Descricao, @ValorDesconto, @Operador)
+DECLARE @Codigo int
+SELECT @Codigo = ISNULL(MAX([codigo]), 0) + 1 FROM [Combo] WHERE [Código Loja] = @Loja
+INSERT INTO [Combo] ([codigo], [Código Loja], [Descricao], [ValorDesconto], [Operador], [DataAtualizacao]) VALUES (@Codigo, @Loja, @Descricao, @ValorDesconto, @Operador, GETDATE())
+SELECT @Codigo AS [codigo]
 GO
 CREATE PROCEDURE [ComboProduto_Inserir_Subgrupo]
-@CodigoComboEdicao decimal(18,4) = NULL,
-@codigoSubGrupo int = NULL,
-@Código_Loja int = NULL,
+@CodigoCombo int = NULL,
+@CodigoSubGrupo int = NULL,
+@Loja int = NULL,
 @QuantidadeItens decimal(18,4) = NULL
 AS
-INSERT INTO [Combo] ([codigoSubGrupo], [Código Loja], [QuantidadeItens]) VALUES (@codigoSubGrupo, @Código_Loja, @QuantidadeItens)
+INSERT INTO [ComboSubgrupo] ([CODIGOCOMBO], [CodigoSubGrupo], [CODIGOLOJA], [QuantidadeItens]) VALUES (@CodigoCombo, @CodigoSubGrupo, @Loja, @QuantidadeItens)
 GO
 CREATE PROCEDURE [ComboProduto_Inserir_Subgrupo_produto]
-@CodigoComboEdicao decimal(18,4) = NULL,
-@codigoSubGrupo int = NULL
+@CodigoCombo int = NULL,
+@CodigoSubGrupo int = NULL,
+@Loja int = NULL,
+@CodigoProduto decimal(18,4) = NULL
 AS
-INSERT INTO [Combo] ([codigoSubGrupo]) VALUES (@codigoSubGrupo)
+INSERT INTO [ComboEstoque] ([CODIGOCOMBO], [CodigoSubGrupo], [CODIGOLOJA], [CodigoEstoque], [Data Atualização]) VALUES (@CodigoCombo, @CodigoSubGrupo, @Loja, @CodigoProduto, GETDATE())
 GO
 CREATE PROCEDURE [ComboProduto_Seleciona_Codigo_Subgrupo]
-@codigoSubGrupo int = NULL
+@Subgrupo varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo] WHERE (@codigoSubGrupo IS NULL OR [codigoSubGrupo] = @codigoSubGrupo)
+SELECT [Código] AS [codigo] FROM [Grupo Subgrupo] WHERE [Descrição] = @Subgrupo AND [Grupo] = 'SUBGRUPO' AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Seleciona_Registro]
-@CodigoComboEdicao varchar(255) = NULL,
-@Código_Loja int = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Combo] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT [codigo], [Descricao], [ValorDesconto], [Operador], [DataAtualizacao] FROM [Combo] WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComboProduto_Update_Registro]
-@CodigoComboEdicao decimal(18,4) = NULL,
-@Código_Loja int = NULL,
+@Codigo int = NULL,
+@Loja int = NULL,
 @Descricao varchar(255) = NULL,
 @ValorDesconto decimal(18,4) = NULL,
-@Operador varchar(255) = NULL
+@Operador varchar(100) = NULL
 AS
-UPDATE [Combo] SET [Descricao] = @Descricao, [ValorDesconto] = @ValorDesconto, [Operador] = @Operador WHERE [Código Loja] = @Código_Loja
+UPDATE [Combo] SET [Descricao] = @Descricao, [ValorDesconto] = @ValorDesconto, [Operador] = @Operador, [DataAtualizacao] = GETDATE() WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComissoesLocal_Insert]
 @ConfigAgenteCodigo varchar(255) = NULL,
@@ -7260,8 +7453,10 @@ AS
 INSERT INTO [Conciliação de Caixa] ([Loja], [Nº Caixa], [Nº Fechamento], [Tipo Pagamento], [Período]) VALUES (@Loja, @Nº_Caixa, @Nº_Fechamento, @Tipo_Pagamento, @Período)
 GO
 CREATE PROCEDURE [Conciliacao_Pendentes_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Conciliação de Caixa]
+SELECT DISTINCT [Data/Hora Abertura], [Nº Fechamento], [Nº Caixa], [Loja]
+FROM [Conciliação de Caixa] WHERE [Loja] = @Loja AND ISNULL([Conciliado], 0) = 0 ORDER BY [Data/Hora Abertura]
 GO
 CREATE PROCEDURE [Conciliacao_Seleciona_Data_Vcto]
 @Tipo_Pagamento varchar(255) = NULL,
@@ -7305,7 +7500,7 @@ CREATE PROCEDURE [Configuracao_Balcao_Update]
 @Balcao_Nao_Usar_Observacoes varchar(255) = NULL,
 @Imprimir_Todos_Produtos_no_Relançamento bit = NULL,
 @Imprimir_Conferência_de_Produtos_ao_Suspender_Balcão bit = NULL,
-@Palavra_Chave_Ticket_1_a_1 decimal(18,4) = NULL,
+@Palavra_Chave_Ticket_1_a_1 varchar(255) = NULL,
 @Bloquear_Pedido_Pendente varchar(255) = NULL,
 @Digitacao_por_Codigo_no_Touch int = NULL,
 @Imprimir_Copa4_Balcão bit = NULL,
@@ -7444,10 +7639,10 @@ UPDATE [Configurações Fechamento Caixa] SET [Manter Vendas Local] = @Manter_Ve
 GO
 CREATE PROCEDURE [Configuracao_Cartao_Update]
 @Cobrar_Consumação bit = NULL,
-@Valor_Consumação_Homem decimal(18,4) = NULL,
-@Valor_Consumação_Mulher decimal(18,4) = NULL,
+@Valor_Consumação_Homem varchar(255) = NULL,
+@Valor_Consumação_Mulher varchar(255) = NULL,
 @Cartao_Limite varchar(255) = NULL,
-@Valor_Limite_Homem decimal(18,4) = NULL,
+@Valor_Limite_Homem varchar(255) = NULL,
 @p6 decimal(18,4) = NULL,
 @Cadastro_de_Portaria int = NULL,
 @Necessário_Gerar_Cartões varchar(255) = NULL,
@@ -7481,7 +7676,7 @@ CREATE PROCEDURE [Configuracao_Cartao_Update]
 @Happy_Hour_Ativado varchar(255) = NULL,
 @Controle_de_Menor_Idade int = NULL
 AS
-UPDATE [Configurações Cartão] SET [Cobrar Consumação] = @Cobrar_Consumação, [Valor Consumação Homem] = @Valor_Consumação_Homem, [Valor Consumação Mulher] = @Valor_Consumação_Mulher, [Valor Limite Homem] = @Valor_Limite_Homem, [Cadastro de Portaria] = @Cadastro_de_Portaria, [Necessário Gerar Cartões] = @Necessário_Gerar_Cartões, [Ingresso Obrigatório Portaria] = @Ingresso_Obrigatório_Portaria, [Gerar Cartão Automático] = @Gerar_Cartão_Automático, [Liberar Micro Terminal] = @Liberar_Micro_Terminal, [Exibir Nomes Recebimento] = @Exibir_Nomes_Recebimento, [Bloquear Cartão Após Venda] = @Bloquear_Cartão_Após_Venda, [Cadastrar Mala Direta] = @Cadastrar_Mala_Direta, [Não Cobrar Serviço Abaixo Consumação] = @Não_Cobrar_Serviço_Abaixo_Consumação, [Não Exibir Total Cartão] = @Não_Exibir_Total_Cartão, [Entrar Mapa Sem Perguntar] = @Entrar_Mapa_Sem_Perguntar, [Entregar na Mesa] = @Entregar_na_Mesa, [Happy Hour Inicio] = @Happy_Hour_Inicio, [Happy Hour Fim] = @Happy_Hour_Fim, [Consumação Individual por Cartão] = @Consumação_Individual_por_Cartão, [Foto Portaria] = @Foto_Portaria, [Enter Para Agrupamento] = @Enter_Para_Agrupamento, [Imprimir Free Pass] = @Imprimir_Free_Pass, [Palavra Chave Free Pass] = @Palavra_Chave_Free_Pass, [RG Obrigatório Portaria] = @RG_Obrigatório_Portaria, [Cobrar Serviço Sobre Consumação Mínima] = @Cobrar_Serviço_Sobre_Consumação_Mínima, [Imprimir Nome Cliente no Ponto Produção] = @Imprimir_Nome_Cliente_no_Ponto_Produção, [Cartão Pré Pago] = @Cartão_Pré_Pago, [Limpar Cadastro Portaria no Abatimento Pré Pago] = @Limpar_Cadastro_Portaria_no_Abatimento_Pré_Pago, [Imprimir Conferência no Recebimento Pré Pago] = @Imprimir_Conferência_no_Recebimento_Pré_Pago, [Busca Por Telefone na Portaria] = @Busca_Por_Telefone_na_Portaria, [Happy Hour Ativado] = @Happy_Hour_Ativado WHERE [Controle de Menor Idade] = @Controle_de_Menor_Idade
+UPDATE [Configurações Cartão] SET [Cobrar Consumação] = @Cobrar_Consumação, [Valor Consumação Homem] = CAST(NULLIF(REPLACE(@Valor_Consumação_Homem, ',', '.'), '') AS decimal(18,4)), [Valor Consumação Mulher] = CAST(NULLIF(REPLACE(@Valor_Consumação_Mulher, ',', '.'), '') AS decimal(18,4)), [Valor Limite Homem] = CAST(NULLIF(REPLACE(@Valor_Limite_Homem, ',', '.'), '') AS decimal(18,4)), [Cadastro de Portaria] = @Cadastro_de_Portaria, [Necessário Gerar Cartões] = @Necessário_Gerar_Cartões, [Ingresso Obrigatório Portaria] = @Ingresso_Obrigatório_Portaria, [Gerar Cartão Automático] = @Gerar_Cartão_Automático, [Liberar Micro Terminal] = @Liberar_Micro_Terminal, [Exibir Nomes Recebimento] = @Exibir_Nomes_Recebimento, [Bloquear Cartão Após Venda] = @Bloquear_Cartão_Após_Venda, [Cadastrar Mala Direta] = @Cadastrar_Mala_Direta, [Não Cobrar Serviço Abaixo Consumação] = @Não_Cobrar_Serviço_Abaixo_Consumação, [Não Exibir Total Cartão] = @Não_Exibir_Total_Cartão, [Entrar Mapa Sem Perguntar] = @Entrar_Mapa_Sem_Perguntar, [Entregar na Mesa] = @Entregar_na_Mesa, [Happy Hour Inicio] = @Happy_Hour_Inicio, [Happy Hour Fim] = @Happy_Hour_Fim, [Consumação Individual por Cartão] = @Consumação_Individual_por_Cartão, [Foto Portaria] = @Foto_Portaria, [Enter Para Agrupamento] = @Enter_Para_Agrupamento, [Imprimir Free Pass] = @Imprimir_Free_Pass, [Palavra Chave Free Pass] = @Palavra_Chave_Free_Pass, [RG Obrigatório Portaria] = @RG_Obrigatório_Portaria, [Cobrar Serviço Sobre Consumação Mínima] = @Cobrar_Serviço_Sobre_Consumação_Mínima, [Imprimir Nome Cliente no Ponto Produção] = @Imprimir_Nome_Cliente_no_Ponto_Produção, [Cartão Pré Pago] = @Cartão_Pré_Pago, [Limpar Cadastro Portaria no Abatimento Pré Pago] = @Limpar_Cadastro_Portaria_no_Abatimento_Pré_Pago, [Imprimir Conferência no Recebimento Pré Pago] = @Imprimir_Conferência_no_Recebimento_Pré_Pago, [Busca Por Telefone na Portaria] = @Busca_Por_Telefone_na_Portaria, [Happy Hour Ativado] = @Happy_Hour_Ativado WHERE [Controle de Menor Idade] = @Controle_de_Menor_Idade
 GO
 CREATE PROCEDURE [Configuracao_Compras_Update]
 @Compras_Endereco_Email varchar(255) = NULL,
@@ -7511,8 +7706,8 @@ CREATE PROCEDURE [Configuracao_Contas_Update]
 @Conta_Imprimir_Total_Pessoa varchar(255) = NULL,
 @Número_Pessoas_Padrão_Conta int = NULL,
 @Contra_Vale_Obrigatório varchar(255) = NULL,
-@Valor_Mínimo_Contra_Vale decimal(18,4) = NULL,
-@Máximo_Valor_Repique decimal(18,4) = NULL,
+@Valor_Mínimo_Contra_Vale varchar(255) = NULL,
+@Máximo_Valor_Repique varchar(255) = NULL,
 @Conta_Msg_Promocional1 varchar(255) = NULL,
 @Conta_Msg_Promocional2 varchar(255) = NULL,
 @Conta_Msg_Promocional3 varchar(255) = NULL,
@@ -7534,11 +7729,11 @@ CREATE PROCEDURE [Configuracao_Contas_Update]
 @TelProcon varchar(255) = NULL,
 @TelAlerj varchar(255) = NULL,
 @PerguntarDesejaImprimirProdutosPontoProducao varchar(255) = NULL,
-@ImprimeHoraConferenciaProduto datetime = NULL,
+@ImprimeHoraConferenciaProduto bit = NULL,
 @ImprimirValoresConferenciaConta decimal(18,4) = NULL,
 @ImprimirSomenteNomeESaldoParaRecebimentoAssinada varchar(255) = NULL
 AS
-UPDATE [Configurações Conta] SET [Imprimir Comprovante Pagamento] = @Imprimir_Comprovante_Pagamento, [Permitir Receber Sem Imprimir Produtos] = @Permitir_Receber_Sem_Imprimir_Produtos, [Permitir Receber Sem Imprimir Conferência] = @Permitir_Receber_Sem_Imprimir_Conferência, [Imprimir Frase Serviço Não Obrigatório] = @Imprimir_Frase_Serviço_Não_Obrigatório, [Imprimir Produtos Preço Zero] = @Imprimir_Produtos_Preço_Zero, [Exibir Frações na Conta] = @Exibir_Frações_na_Conta, [Fechar Conta  Operador] = @Fechar_Conta_Operador, [Exibir Todos Atendentes na Conta] = @Exibir_Todos_Atendentes_na_Conta, [Senha para Fechar F6] = @Senha_para_Fechar_F6, [Exibir Tempo Permanência] = @Exibir_Tempo_Permanência, [Exibir Mensagem Troco] = @Exibir_Mensagem_Troco, [Imprimir Via Cliente Conta Assinada] = @Imprimir_Via_Cliente_Conta_Assinada, [Pedir Dados Cheque] = @Pedir_Dados_Cheque, [Contra Vale Obrigatório] = @Contra_Vale_Obrigatório, [Valor Mínimo Contra Vale] = @Valor_Mínimo_Contra_Vale, [Máximo Valor Repique] = @Máximo_Valor_Repique, [Não Permitir Fechamento F4] = @Não_Permitir_Fechamento_F4, [Não Permitir Fechamento F5] = @Não_Permitir_Fechamento_F5, [Pedir Senha Reabertura de Conta] = @Pedir_Senha_Reabertura_de_Conta, [Exibir Primeiro Pedido] = @Exibir_Primeiro_Pedido, [Imprime Produto 2 Linhas] = @Imprime_Produto_2_Linhas, [Imprime Cupom Como Senha Expandido] = @Imprime_Cupom_Como_Senha_Expandido, [Imprime Observacao do Produto] = @Imprime_Observacao_do_Produto, [Texto Identifica Consumidor] = @Texto_Identifica_Consumidor, [Alertar Repique Dinheiro] = @Alertar_Repique_Dinheiro, [PerguntarDesejaImprimirProdutosPontoProducao] = @PerguntarDesejaImprimirProdutosPontoProducao, [ImprimirValoresConferenciaConta] = @ImprimirValoresConferenciaConta, [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] = @ImprimirSomenteNomeESaldoParaRecebimentoAssinada WHERE [Número Pessoas Padrão Conta] = @Número_Pessoas_Padrão_Conta
+UPDATE [Configurações Conta] SET [Imprimir Comprovante Pagamento] = @Imprimir_Comprovante_Pagamento, [Permitir Receber Sem Imprimir Produtos] = @Permitir_Receber_Sem_Imprimir_Produtos, [Permitir Receber Sem Imprimir Conferência] = @Permitir_Receber_Sem_Imprimir_Conferência, [Imprimir Frase Serviço Não Obrigatório] = @Imprimir_Frase_Serviço_Não_Obrigatório, [Imprimir Produtos Preço Zero] = @Imprimir_Produtos_Preço_Zero, [Exibir Frações na Conta] = @Exibir_Frações_na_Conta, [Fechar Conta  Operador] = @Fechar_Conta_Operador, [Exibir Todos Atendentes na Conta] = @Exibir_Todos_Atendentes_na_Conta, [Senha para Fechar F6] = @Senha_para_Fechar_F6, [Exibir Tempo Permanência] = @Exibir_Tempo_Permanência, [Exibir Mensagem Troco] = @Exibir_Mensagem_Troco, [Imprimir Via Cliente Conta Assinada] = @Imprimir_Via_Cliente_Conta_Assinada, [Pedir Dados Cheque] = @Pedir_Dados_Cheque, [Contra Vale Obrigatório] = @Contra_Vale_Obrigatório, [Valor Mínimo Contra Vale] = CAST(NULLIF(REPLACE(@Valor_Mínimo_Contra_Vale, ',', '.'), '') AS decimal(18,4)), [Máximo Valor Repique] = CAST(NULLIF(REPLACE(@Máximo_Valor_Repique, ',', '.'), '') AS decimal(18,4)), [Não Permitir Fechamento F4] = @Não_Permitir_Fechamento_F4, [Não Permitir Fechamento F5] = @Não_Permitir_Fechamento_F5, [Pedir Senha Reabertura de Conta] = @Pedir_Senha_Reabertura_de_Conta, [Exibir Primeiro Pedido] = @Exibir_Primeiro_Pedido, [Imprime Produto 2 Linhas] = @Imprime_Produto_2_Linhas, [Imprime Cupom Como Senha Expandido] = @Imprime_Cupom_Como_Senha_Expandido, [Imprime Observacao do Produto] = @Imprime_Observacao_do_Produto, [Texto Identifica Consumidor] = @Texto_Identifica_Consumidor, [Alertar Repique Dinheiro] = @Alertar_Repique_Dinheiro, [PerguntarDesejaImprimirProdutosPontoProducao] = @PerguntarDesejaImprimirProdutosPontoProducao, [ImprimirValoresConferenciaConta] = @ImprimirValoresConferenciaConta, [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] = @ImprimirSomenteNomeESaldoParaRecebimentoAssinada WHERE [Número Pessoas Padrão Conta] = @Número_Pessoas_Padrão_Conta
 GO
 CREATE PROCEDURE [Configuracao_Controles_Update]
 @Não_Usar_Tela_Mesas bit = NULL,
@@ -7561,11 +7756,11 @@ CREATE PROCEDURE [Configuracao_Controles_Update]
 @senha_teclado_virtual int = NULL,
 @contabilizar_ticket_medio_produto decimal(18,4) = NULL,
 @ticket_medio_na_tela decimal(18,4) = NULL,
-@HoraInicioInventarioSPED datetime = NULL,
+@HoraInicioInventarioSPED varchar(255) = NULL,
 @GeraBlocoHMensal varchar(255) = NULL,
 @GeraBlocoHFev varchar(255) = NULL,
 @Solicitar_Sangria bit = NULL,
-@Valor_Sangria decimal(18,4) = NULL,
+@Valor_Sangria varchar(255) = NULL,
 @Controle_NFe_Reclassificacao_Caixa varchar(255) = NULL,
 @RegiaoObrigatoria varchar(255) = NULL,
 @Bloqueio_Vendas varchar(255) = NULL,
@@ -7587,7 +7782,7 @@ CREATE PROCEDURE [Configuracao_Controles_Update]
 @EntradaMercadoriaBaixarXMLNFe varchar(255) = NULL,
 @EntradaMercadoriaValidarNFeOnline varchar(255) = NULL
 AS
-UPDATE [Configurações Controles] SET [Não Usar Tela Mesas] = @Não_Usar_Tela_Mesas, [Não Usar Tela Cartão] = @Não_Usar_Tela_Cartão, [Não Usar Tela Balcão] = @Não_Usar_Tela_Balcão, [Não Usar Tela Delivery] = @Não_Usar_Tela_Delivery, [Exibir Mensagem Pendura Bloqueada Delivery] = @Exibir_Mensagem_Pendura_Bloqueada_Delivery, [Usar Busca de Cliente por Loja] = @Usar_Busca_de_Cliente_por_Loja, [Copia Dados Local] = @Copia_Dados_Local, [Fornecedor Obrigatório no Cadastro de Produtos] = @Fornecedor_Obrigatório_no_Cadastro_de_Produtos, [Permitir Alterar Preço Compra Produto Composto] = @Permitir_Alterar_Preço_Compra_Produto_Composto, [senha_teclado_virtual] = @senha_teclado_virtual, [contabilizar_ticket_medio_produto] = @contabilizar_ticket_medio_produto, [ticket_medio_na_tela] = @ticket_medio_na_tela, [GeraBlocoHMensal] = @GeraBlocoHMensal, [GeraBlocoHFev] = @GeraBlocoHFev, [Solicitar_Sangria] = @Solicitar_Sangria, [Valor_Sangria] = @Valor_Sangria, [LancarDespedicioCancelamentoItem] = @LancarDespedicioCancelamentoItem, [BaixarDespedicioFechamentoCaixa] = @BaixarDespedicioFechamentoCaixa, [Teclado_Virtual_Para_Buscar_Cliente_Assinada] = @Teclado_Virtual_Para_Buscar_Cliente_Assinada, [Adicionar_Cliente_Assinada_com_Tecla_Enter] = @Adicionar_Cliente_Assinada_com_Tecla_Enter, [Receber_Com_Enter_telas_Touch] = @Receber_Com_Enter_telas_Touch, [ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal] = @ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal WHERE [Controle de Fidelidade] = @Controle_de_Fidelidade
+UPDATE [Configurações Controles] SET [Não Usar Tela Mesas] = @Não_Usar_Tela_Mesas, [Não Usar Tela Cartão] = @Não_Usar_Tela_Cartão, [Não Usar Tela Balcão] = @Não_Usar_Tela_Balcão, [Não Usar Tela Delivery] = @Não_Usar_Tela_Delivery, [Exibir Mensagem Pendura Bloqueada Delivery] = @Exibir_Mensagem_Pendura_Bloqueada_Delivery, [Usar Busca de Cliente por Loja] = @Usar_Busca_de_Cliente_por_Loja, [Copia Dados Local] = @Copia_Dados_Local, [Fornecedor Obrigatório no Cadastro de Produtos] = @Fornecedor_Obrigatório_no_Cadastro_de_Produtos, [Permitir Alterar Preço Compra Produto Composto] = @Permitir_Alterar_Preço_Compra_Produto_Composto, [senha_teclado_virtual] = @senha_teclado_virtual, [contabilizar_ticket_medio_produto] = @contabilizar_ticket_medio_produto, [ticket_medio_na_tela] = @ticket_medio_na_tela, [GeraBlocoHMensal] = @GeraBlocoHMensal, [GeraBlocoHFev] = @GeraBlocoHFev, [Solicitar_Sangria] = @Solicitar_Sangria, [Valor_Sangria] = CAST(NULLIF(REPLACE(@Valor_Sangria, ',', '.'), '') AS decimal(18,4)), [LancarDespedicioCancelamentoItem] = @LancarDespedicioCancelamentoItem, [BaixarDespedicioFechamentoCaixa] = @BaixarDespedicioFechamentoCaixa, [Teclado_Virtual_Para_Buscar_Cliente_Assinada] = @Teclado_Virtual_Para_Buscar_Cliente_Assinada, [Adicionar_Cliente_Assinada_com_Tecla_Enter] = @Adicionar_Cliente_Assinada_com_Tecla_Enter, [Receber_Com_Enter_telas_Touch] = @Receber_Com_Enter_telas_Touch, [ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal] = @ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal WHERE [Controle de Fidelidade] = @Controle_de_Fidelidade
 GO
 CREATE PROCEDURE [Configuracao_Entregas_Update]
 @Entrega_Taxa decimal(18,4) = NULL,
@@ -7631,7 +7826,7 @@ AS
 UPDATE [Configurações Entrega] SET [Tempo Entrega Padrão] = @Tempo_Entrega_Padrão, [Tempo Adicional para Pedidos] = @Tempo_Adicional_para_Pedidos WHERE [Numero de Pedidos Entregue no Tempo Padrão] = @Numero_de_Pedidos_Entregue_no_Tempo_Padrão
 GO
 CREATE PROCEDURE [Configuracao_Geral_Update]
-@Nº_Loja int = NULL,
+@Nº_Loja varchar(255) = NULL,
 @Bairro varchar(255) = NULL,
 @DDD varchar(255) = NULL,
 @País varchar(255) = NULL,
@@ -7768,7 +7963,7 @@ CREATE PROCEDURE [Configuracao_Multilojas_Update]
 @EmailNotificacaoRemetente varchar(255) = NULL,
 @EmailNotificacaoSenha varchar(255) = NULL,
 @EmailNotificacaoServidor varchar(255) = NULL,
-@EmailNotificacaoPorta int = NULL,
+@EmailNotificacaoPorta varchar(255) = NULL,
 @EmailNotificacaoSSL varchar(255) = NULL,
 @MultiLojas_ReplicarCadastro varchar(255) = NULL
 AS
@@ -7791,7 +7986,7 @@ CREATE PROCEDURE [Configuracao_Perifericos_Update]
 @Dividir_Vários_Cupons_Para_Cartão_Crédito varchar(255) = NULL,
 @Serial_PinPad_Pendura varchar(255) = NULL,
 @Bematech_Restaurante varchar(255) = NULL,
-@Balança_Porta_Serial int = NULL,
+@Balança_Porta_Serial varchar(255) = NULL,
 @Balança_Bits_por_Segundo varchar(255) = NULL,
 @Balança_Paridade varchar(255) = NULL,
 @Balança_Bits_de_Dados varchar(255) = NULL,
@@ -7804,7 +7999,7 @@ CREATE PROCEDURE [Configuracao_Perifericos_Update]
 @Perifericos_TEF_Direcao varchar(255) = NULL,
 @Perifericos_Balanca_Protocolo varchar(255) = NULL,
 @IPServidorTEF varchar(255) = NULL,
-@CodigoEmpresaTEF int = NULL,
+@CodigoEmpresaTEF varchar(255) = NULL,
 @CaminhoArquivoIntegracaoCatraca text = NULL,
 @MascaraIntegracaoCatraca varchar(255) = NULL,
 @RecebimentoComanda varchar(255) = NULL,
@@ -7822,7 +8017,7 @@ INSERT INTO [Configurações Usuarios] ([Codigo], [Operador], [Caixa]) VALUES (@
 GO
 CREATE PROCEDURE [Configuracao_Vendas_Update]
 @Cobrar_Serviço bit = NULL,
-@Valor_Serviço decimal(18,4) = NULL,
+@Valor_Serviço varchar(255) = NULL,
 @Pedir_Atendente varchar(255) = NULL,
 @Vendas_Codigo_Barras varchar(255) = NULL,
 @Cobrar_Frações_Pelo_Preço_Maior decimal(18,4) = NULL,
@@ -7863,7 +8058,7 @@ CREATE PROCEDURE [Configuracao_Vendas_Update]
 @GravarServicoComoProduto varchar(255) = NULL,
 @ImpressaoPendente varchar(255) = NULL
 AS
-UPDATE [Configurações Vendas] SET [Cobrar Serviço] = @Cobrar_Serviço, [Valor Serviço] = @Valor_Serviço, [Pedir Atendente] = @Pedir_Atendente, [Cobrar Frações Pelo Preço Maior] = @Cobrar_Frações_Pelo_Preço_Maior, [Enter Para Cardápio] = @Enter_Para_Cardápio, [Não Imprimir Produtos F3] = @Não_Imprimir_Produtos_F3, [Ocultar Detalhes Mapa] = @Ocultar_Detalhes_Mapa, [Bloquear Enter Para Mapa] = @Bloquear_Enter_Para_Mapa, [Baixar Estoque On Line] = @Baixar_Estoque_On_Line, [Busca Padrão Pendura] = @Busca_Padrão_Pendura, [Senha Para Cortesia] = @Senha_Para_Cortesia, [Texto Serviço] = @Texto_Serviço, [Checar Importação Tabela Produtos] = @Checar_Importação_Tabela_Produtos, [Checar Importação Clientes] = @Checar_Importação_Clientes, [Usar Observações por Subgrupo] = @Usar_Observações_por_Subgrupo, [Imprimir Comprovante de Transferência de Item] = @Imprimir_Comprovante_de_Transferência_de_Item, [Pedir Senha para Transferência de Item] = @Pedir_Senha_para_Transferência_de_Item, [Tecla de Atalho sem Quantidade] = @Tecla_de_Atalho_sem_Quantidade, [Não Carrega Ultimo Atendente] = @Não_Carrega_Ultimo_Atendente, [Pede Senha do Atendente] = @Pede_Senha_do_Atendente, [Trazer Itens Como Transferidos] = @Trazer_Itens_Como_Transferidos, [Imprimir Comprovante Cancelamento F9] = @Imprimir_Comprovante_Cancelamento_F9, [Aplicar Desconto Padrão Somente Subtotal] = @Aplicar_Desconto_Padrão_Somente_Subtotal, [Optar Por Repique] = @Optar_Por_Repique, [RS_Obriga_ID_Consumidor] = @RS_Obriga_ID_Consumidor, [PedirSomenteCPF] = @PedirSomenteCPF, [GravarServicoComoProduto] = @GravarServicoComoProduto, [ImpressaoPendente] = @ImpressaoPendente WHERE [Controle de Tablita] = @Controle_de_Tablita
+UPDATE [Configurações Vendas] SET [Cobrar Serviço] = @Cobrar_Serviço, [Valor Serviço] = CAST(NULLIF(REPLACE(@Valor_Serviço, ',', '.'), '') AS decimal(18,4)), [Pedir Atendente] = @Pedir_Atendente, [Cobrar Frações Pelo Preço Maior] = @Cobrar_Frações_Pelo_Preço_Maior, [Enter Para Cardápio] = @Enter_Para_Cardápio, [Não Imprimir Produtos F3] = @Não_Imprimir_Produtos_F3, [Ocultar Detalhes Mapa] = @Ocultar_Detalhes_Mapa, [Bloquear Enter Para Mapa] = @Bloquear_Enter_Para_Mapa, [Baixar Estoque On Line] = @Baixar_Estoque_On_Line, [Busca Padrão Pendura] = @Busca_Padrão_Pendura, [Senha Para Cortesia] = @Senha_Para_Cortesia, [Texto Serviço] = @Texto_Serviço, [Checar Importação Tabela Produtos] = @Checar_Importação_Tabela_Produtos, [Checar Importação Clientes] = @Checar_Importação_Clientes, [Usar Observações por Subgrupo] = @Usar_Observações_por_Subgrupo, [Imprimir Comprovante de Transferência de Item] = @Imprimir_Comprovante_de_Transferência_de_Item, [Pedir Senha para Transferência de Item] = @Pedir_Senha_para_Transferência_de_Item, [Tecla de Atalho sem Quantidade] = @Tecla_de_Atalho_sem_Quantidade, [Não Carrega Ultimo Atendente] = @Não_Carrega_Ultimo_Atendente, [Pede Senha do Atendente] = @Pede_Senha_do_Atendente, [Trazer Itens Como Transferidos] = @Trazer_Itens_Como_Transferidos, [Imprimir Comprovante Cancelamento F9] = @Imprimir_Comprovante_Cancelamento_F9, [Aplicar Desconto Padrão Somente Subtotal] = @Aplicar_Desconto_Padrão_Somente_Subtotal, [Optar Por Repique] = @Optar_Por_Repique, [RS_Obriga_ID_Consumidor] = @RS_Obriga_ID_Consumidor, [PedirSomenteCPF] = @PedirSomenteCPF, [GravarServicoComoProduto] = @GravarServicoComoProduto, [ImpressaoPendente] = @ImpressaoPendente WHERE [Controle de Tablita] = @Controle_de_Tablita
 GO
 CREATE PROCEDURE [Configuracoes_Balcao_Seleciona]
 AS
@@ -7917,12 +8112,12 @@ CREATE PROCEDURE [Configuracoes_FidelidadeWeb_Update]
 @AbrirTelaFidelidadeWebAutomaticamente bit = NULL,
 @Fidelidade_Servidor varchar(255) = NULL,
 @Fidelidade_DiasParaExpirarOsPontos varchar(255) = NULL,
-@DiasParaConsultarPontos decimal(18,4) = NULL,
+@DiasParaConsultarPontos varchar(255) = NULL,
 @PontoDobroSemanaAniversario bit = NULL,
 @Fidelidade_FatorDeConversao varchar(255) = NULL,
 @Fidelidade_TempoChecagemEnvioPontoPendencia decimal(18,4) = NULL
 AS
-UPDATE [ConfiguracoesFidelidadeWEB] SET [FidelidadeWeb] = @FidelidadeWeb, [ImprimirSaldo] = @ImprimirSaldo, [AbrirTelaFidelidadeWebAutomaticamente] = @AbrirTelaFidelidadeWebAutomaticamente, [DiasParaConsultarPontos] = @DiasParaConsultarPontos, [PontoDobroSemanaAniversario] = @PontoDobroSemanaAniversario
+UPDATE [ConfiguracoesFidelidadeWEB] SET [FidelidadeWeb] = @FidelidadeWeb, [ImprimirSaldo] = @ImprimirSaldo, [AbrirTelaFidelidadeWebAutomaticamente] = @AbrirTelaFidelidadeWebAutomaticamente, [DiasParaConsultarPontos] = CAST(NULLIF(REPLACE(@DiasParaConsultarPontos, ',', '.'), '') AS decimal(18,4)), [PontoDobroSemanaAniversario] = @PontoDobroSemanaAniversario
 GO
 CREATE PROCEDURE [Configuracoes_Financeiro_Seleciona]
 AS
@@ -8141,81 +8336,92 @@ SELECT * FROM [Conta Corrente Assinada] WHERE (@Código_Cliente IS NULL OR [Cód
 GO
 CREATE PROCEDURE [Contadores_Carrega_Grade]
 AS
-SELECT * FROM [Contadores]
+SELECT [CRC], [NomeContador], [Estado], [DDD], [Telefone], [Cidade] FROM [Contadores] ORDER BY [NomeContador]
 GO
 CREATE PROCEDURE [Contadores_Delete_Registro]
-@CRC varchar(255) = NULL
+@CRC varchar(100) = NULL
 AS
 DELETE FROM [Contadores] WHERE [CRC] = @CRC
 GO
 CREATE PROCEDURE [Contadores_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(20) = NULL
 AS
-SELECT * FROM [Contadores]
+-- unused: @Pesquisa (the only numeric criterion is DDD)
+SELECT [CRC], [NomeContador], [Estado], [DDD], [Telefone], [Cidade] FROM [Contadores] WHERE [DDD] = @BuscaRapida ORDER BY [NomeContador]
 GO
 CREATE PROCEDURE [Contadores_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Contadores]
+SELECT [CRC], [NomeContador], [Estado], [DDD], [Telefone], [Cidade] FROM [Contadores]
+WHERE (@Pesquisa = 'CRC Contador' AND [CRC] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Nome Contador' AND [NomeContador] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'UF' AND [Estado] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Telefone' AND [Telefone] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Cidade' AND [Cidade] LIKE @BuscaRapida)
+ORDER BY [NomeContador]
 GO
 CREATE PROCEDURE [Contadores_Inserir_Registro]
-@GUID varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@CRC varchar(255) = NULL,
-@NomeContador varchar(255) = NULL,
-@CPF varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@CEP varchar(255) = NULL,
+@GUID varchar(50) = NULL,
+@Operador varchar(100) = NULL,
+@CRC varchar(100) = NULL,
+@NomeContador varchar(100) = NULL,
+@CPF varchar(20) = NULL,
+@CNPJ varchar(20) = NULL,
+@CEP varchar(10) = NULL,
 @Endereco varchar(255) = NULL,
-@Numero int = NULL,
+@Numero varchar(20) = NULL,
 @Complemento varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
 @Email varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado varchar(20) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL
 AS
-INSERT INTO [Contadores] ([Operador], [CRC], [NomeContador], [CPF], [CNPJ], [CEP], [Endereco], [Numero], [Complemento], [Bairro], [DDD], [Telefone], [Fax], [Email], [Cidade], [Estado]) VALUES (@Operador, @CRC, @NomeContador, @CPF, @CNPJ, @CEP, @Endereco, @Numero, @Complemento, @Bairro, @DDD, @Telefone, @Fax, @Email, @Cidade, @Estado)
+DECLARE @CodigoContador int
+SELECT @CodigoContador = ISNULL(MAX([COD_CONTADOR]), 0) + 1 FROM [Contadores]
+INSERT INTO [Contadores] ([COD_CONTADOR], [GUID], [Operador], [Data Atualização], [CRC], [NomeContador], [CPF], [CNPJ], [CEP], [Endereco], [Numero], [Complemento], [Bairro], [DDD], [Telefone], [Fax], [Email], [IBGE Cidade], [IBGE Estado], [Cidade], [Estado])
+VALUES (@CodigoContador, @GUID, @Operador, GETDATE(), @CRC, @NomeContador, @CPF, @CNPJ, @CEP, @Endereco, NULLIF(@Numero, ''), @Complemento, @Bairro, @DDD, @Telefone, @Fax, @Email, @IBGECidade, NULLIF(@IBGEEstado, ''), @Cidade, @Estado)
 GO
 CREATE PROCEDURE [Contadores_Seleciona_Registro]
-@Codigo varchar(255) = NULL
+@CRC varchar(100) = NULL
 AS
-SELECT * FROM [Contadores]
+SELECT * FROM [Contadores] WHERE [CRC] = @CRC
 GO
 CREATE PROCEDURE [Contadores_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Contadores]
+SELECT * FROM [Contadores] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Contadores_Update_Registro]
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@CRCOriginal varchar(255) = NULL,
-@CRC varchar(255) = NULL,
-@NomeContador varchar(255) = NULL,
-@CPF varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@CEP varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@CRCOriginal varchar(100) = NULL,
+@CRC varchar(100) = NULL,
+@NomeContador varchar(100) = NULL,
+@CPF varchar(20) = NULL,
+@CNPJ varchar(20) = NULL,
+@CEP varchar(10) = NULL,
 @Endereco varchar(255) = NULL,
-@Numero int = NULL,
+@Numero varchar(20) = NULL,
 @Complemento varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
 @Email varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado varchar(20) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL
 AS
-UPDATE [Contadores] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [CRC] = @CRC, [NomeContador] = @NomeContador, [CPF] = @CPF, [CNPJ] = @CNPJ, [CEP] = @CEP, [Endereco] = @Endereco, [Complemento] = @Complemento, [Bairro] = @Bairro, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [Cidade] = @Cidade, [Estado] = @Estado WHERE [Numero] = @Numero
+UPDATE [Contadores] SET [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [CRC] = @CRC, [NomeContador] = @NomeContador, [CPF] = @CPF, [CNPJ] = @CNPJ, [CEP] = @CEP, [Endereco] = @Endereco, [Numero] = NULLIF(@Numero, ''), [Complemento] = @Complemento, [Bairro] = @Bairro, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [IBGE Cidade] = @IBGECidade, [IBGE Estado] = NULLIF(@IBGEEstado, ''), [Cidade] = @Cidade, [Estado] = @Estado
+WHERE [CRC] = @CRCOriginal
 GO
 CREATE PROCEDURE [Contas_Fechadas_Update]
 @Nº_Cupom int = NULL,
@@ -8239,203 +8445,246 @@ AS
 UPDATE [Contas Fechadas] SET [Valor Desconto] = @Valor_Desconto, [ValorDescontoCombo] = @ValorDescontoCombo WHERE [Nº Cupom] = @Nº_Cupom AND [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega]
-@ConfigLojaPadrao decimal(18,4) = NULL
+@Loja int = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Contas Financeiras]
+SELECT [Código Conta] AS [CodigoConta], [Nome Conta] AS [NomeConta], [Conta Corrente] AS [ContaCorrente], [DigitoVerificadorContaCorrente] AS [DigitoContaCorrente], [CodigoConvenio] AS [Convenio], [DigitoConvenio], [Codigobanco] AS [CodigoBacen]
+FROM [Contas Financeiras] WHERE [Loja] = @Loja AND (ISNULL(@Filtro, '') = '' OR [Nome Conta] LIKE '%' + @Filtro + '%') ORDER BY [Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Contas Financeiras]
+SELECT [Código Conta], [Nome Conta], [Agencia], [DigitoVerificadorAgencia], [Nome Agencia], [Conta Corrente], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Limite], [Código Conta] AS [IdContaFinanceira]
+FROM [Contas Financeiras] WHERE [Loja] = @Loja ORDER BY [Código Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Delete_Registro]
-@Código_Conta int = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Contas Financeiras] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja
+DELETE FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Financeiras_Filtra_Grade_Numero]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Conta], [Nome Conta], [Agencia], [DigitoVerificadorAgencia], [Nome Agencia], [Conta Corrente], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Limite], [Código Conta] AS [IdContaFinanceira] FROM [Contas Financeiras]
+WHERE [Loja] = @Loja AND ((@Pesquisa = 'Código Conta' AND [Código Conta] = @BuscaRapida) OR (@Pesquisa = 'Limite' AND [Limite] = @BuscaRapida))
+ORDER BY [Código Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Conta], [Nome Conta], [Agencia], [DigitoVerificadorAgencia], [Nome Agencia], [Conta Corrente], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Limite], [Código Conta] AS [IdContaFinanceira] FROM [Contas Financeiras]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Nome Agencia' AND [Nome Agencia] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Nome Conta' AND [Nome Conta] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Agencia' AND [Agencia] = @BuscaRapida)
+  OR (@Pesquisa = 'Conta Corrente' AND [Conta Corrente] = @BuscaRapida))
+ORDER BY [Código Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Inserir_Registro]
-@Nome_Conta varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@p3 varchar(255) = NULL,
+@NomeConta varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
 @Loja int = NULL,
-@Limite varchar(255) = NULL,
-@Nome_Agencia varchar(255) = NULL,
-@CodAgencia varchar(255) = NULL,
-@Conta_Corrente varchar(255) = NULL,
-@Conta_Caixa int = NULL,
-@Código_Conta int = NULL,
-@ckbHabilitado bit = NULL,
-@CodigoConvenio int = NULL,
-@DigitoConvenio varchar(255) = NULL,
-@DigitoVerificadorAgencia varchar(255) = NULL,
-@DigitoVerificadorContaCorrente varchar(255) = NULL,
-@NomeFavorecido varchar(255) = NULL,
-@CpfCnpj varchar(255) = NULL,
-@Codigobanco int = NULL
+@Limite decimal(18,4) = NULL,
+@NomeAgencia varchar(100) = NULL,
+@Agencia varchar(10) = NULL,
+@ContaCorrente varchar(10) = NULL,
+@ContaCaixa bit = NULL,
+@CodigoConta int = NULL,
+@DebitoAutomatico bit = NULL,
+@CodigoConvenio varchar(20) = NULL,
+@DigitoConvenio varchar(100) = NULL,
+@DigitoVerificadorAgencia varchar(100) = NULL,
+@DigitoVerificadorContaCorrente varchar(100) = NULL,
+@NomeFavorecido varchar(100) = NULL,
+@CpfCnpj varchar(20) = NULL,
+@CodigoBanco varchar(20) = NULL
 AS
-INSERT INTO [Contas Financeiras] ([Nome Conta], [Operador], [Loja], [Limite], [Nome Agencia], [Conta Corrente], [Conta Caixa], [Código Conta], [CodigoConvenio], [DigitoConvenio], [DigitoVerificadorAgencia], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Codigobanco]) VALUES (@Nome_Conta, @Operador, @Loja, @Limite, @Nome_Agencia, @Conta_Corrente, @Conta_Caixa, @Código_Conta, @CodigoConvenio, @DigitoConvenio, @DigitoVerificadorAgencia, @DigitoVerificadorContaCorrente, @NomeFavorecido, @CpfCnpj, @Codigobanco)
+INSERT INTO [Contas Financeiras] ([Nome Conta], [Operador], [Data Atualização], [Loja], [Limite], [Nome Agencia], [Agencia], [Conta Corrente], [Conta Caixa], [Código Conta], [DebitoAutomatico], [CodigoConvenio], [DigitoConvenio], [DigitoVerificadorAgencia], [DigitoVerificadorContaCorrente], [NomeFavorecido], [CpfCnpj], [Codigobanco])
+VALUES (@NomeConta, @Operador, @DataAtualizacao, @Loja, @Limite, @NomeAgencia, @Agencia, @ContaCorrente, @ContaCaixa, @CodigoConta, @DebitoAutomatico, NULLIF(@CodigoConvenio, ''), @DigitoConvenio, @DigitoVerificadorAgencia, @DigitoVerificadorContaCorrente, @NomeFavorecido, @CpfCnpj, NULLIF(@CodigoBanco, ''))
 GO
 CREATE PROCEDURE [Contas_Financeiras_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL,
-@Maximo bit = NULL
+@Maximo bit = 0
 AS
-SELECT * FROM [Contas Financeiras] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Maximo 1: the last account of the store
+IF @Maximo = 1
+SELECT @CodigoConta = MAX([Código Conta]) FROM [Contas Financeiras] WHERE [Loja] = @Loja
+SELECT * FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Financeiras_Update_Registro]
-@Código_Conta int = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL,
-@Nome_Conta varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@p5 varchar(255) = NULL,
-@Limite varchar(255) = NULL,
-@Nome_Agencia varchar(255) = NULL,
-@CodAgencia varchar(255) = NULL,
-@Conta_Corrente varchar(255) = NULL,
-@Conta_Caixa int = NULL,
-@ckbHabilitado bit = NULL,
-@CodigoConvenio int = NULL,
-@DigitoConvenio varchar(255) = NULL,
-@DigitoVerificadorAgencia varchar(255) = NULL,
-@DigitoVerificadorContaCorrente varchar(255) = NULL,
-@NomeFavorecido varchar(255) = NULL,
-@CpfCnpj varchar(255) = NULL,
-@Codigobanco int = NULL
+@NomeConta varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Limite decimal(18,4) = NULL,
+@NomeAgencia varchar(100) = NULL,
+@Agencia varchar(10) = NULL,
+@ContaCorrente varchar(10) = NULL,
+@ContaCaixa bit = NULL,
+@DebitoAutomatico bit = NULL,
+@CodigoConvenio varchar(20) = NULL,
+@DigitoConvenio varchar(100) = NULL,
+@DigitoVerificadorAgencia varchar(100) = NULL,
+@DigitoVerificadorContaCorrente varchar(100) = NULL,
+@NomeFavorecido varchar(100) = NULL,
+@CpfCnpj varchar(20) = NULL,
+@CodigoBanco varchar(20) = NULL
 AS
-UPDATE [Contas Financeiras] SET [Nome Conta] = @Nome_Conta, [Operador] = @Operador, [Limite] = @Limite, [Nome Agencia] = @Nome_Agencia, [Conta Corrente] = @Conta_Corrente, [Conta Caixa] = @Conta_Caixa, [DigitoConvenio] = @DigitoConvenio, [DigitoVerificadorAgencia] = @DigitoVerificadorAgencia, [DigitoVerificadorContaCorrente] = @DigitoVerificadorContaCorrente, [NomeFavorecido] = @NomeFavorecido, [CpfCnpj] = @CpfCnpj WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [CodigoConvenio] = @CodigoConvenio AND [Codigobanco] = @Codigobanco
+UPDATE [Contas Financeiras] SET [Nome Conta] = @NomeConta, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao, [Limite] = @Limite, [Nome Agencia] = @NomeAgencia, [Agencia] = @Agencia, [Conta Corrente] = @ContaCorrente, [Conta Caixa] = @ContaCaixa, [DebitoAutomatico] = @DebitoAutomatico, [CodigoConvenio] = NULLIF(@CodigoConvenio, ''), [DigitoConvenio] = @DigitoConvenio, [DigitoVerificadorAgencia] = @DigitoVerificadorAgencia, [DigitoVerificadorContaCorrente] = @DigitoVerificadorContaCorrente, [NomeFavorecido] = @NomeFavorecido, [CpfCnpj] = @CpfCnpj, [Codigobanco] = NULLIF(@CodigoBanco, '')
+WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Financeiras_Verifica_Codigo_Existente]
-@Código_Conta int = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas Financeiras] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Conta] FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_Credores]
-@TextoNulo varchar(255) = NULL
+@TipoLista varchar(20) = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Contas a Pagar]
+-- unused: @TipoLista (the screens always send 'TextoNulo')
+SELECT [Nome Fornecedor] AS [Credor], [Código Fornecedor] AS [Código], [CGC] AS [CNPJ], [Inscrição Estadual] AS [Inscrição], [Estado], [DDD], [Telefone], [Contato], [Plano de Contas], [Plano de Contas 2]
+FROM [Fornecedores] WHERE (ISNULL(@Filtro, '') = '' OR [Nome Fornecedor] LIKE '%' + @Filtro + '%') ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar]
+SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histórico1], [Plano de Contas], [Plano de Contas2], [N Documento], [Data Emissão], [Valor Pagamento], [Data Pagamento]
+FROM [Contas a Pagar] WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_1]
-@TextoNulo varchar(255) = NULL
+@TipoLista varchar(20) = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Contas a Pagar]
+-- unused: @TipoLista (the screens always send 'TextoNulo')
+SELECT [Nome Conta] AS [Plano de Contas 1], [Código Conta], [Grupo DRE] FROM [Plano de Contas] WHERE [Número Plano] = 1 AND (ISNULL(@Filtro, '') = '' OR [Nome Conta] LIKE '%' + @Filtro + '%') ORDER BY [Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_2]
-@TextoNulo varchar(255) = NULL
+@TipoLista varchar(20) = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Contas a Pagar]
+-- unused: @TipoLista (the screens always send 'TextoNulo')
+SELECT P2.[Nome Conta] AS [Plano 2], P1.[Nome Conta] AS [Plano 1], P2.[Código Conta] FROM [Plano de Contas] P2 LEFT JOIN [Plano de Contas] P1 ON P1.[Código Conta] = P2.[Plano 1]
+WHERE P2.[Número Plano] = 2 AND (ISNULL(@Filtro, '') = '' OR P2.[Nome Conta] LIKE '%' + @Filtro + '%') ORDER BY P1.[Nome Conta], P2.[Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Pagar_Carrega_PlanoContas_2_de_plano1]
-@TextoNulo varchar(255) = NULL
+@TipoLista varchar(20) = NULL,
+@Plano1 varchar(255) = NULL
 AS
-SELECT * FROM [Contas a Pagar]
+-- unused: @TipoLista (the screens always send 'TextoNulo')
+SELECT P2.[Nome Conta] AS [Plano 2], P1.[Nome Conta] AS [Plano 1], P2.[Código Conta] FROM [Plano de Contas] P2 INNER JOIN [Plano de Contas] P1 ON P1.[Código Conta] = P2.[Plano 1]
+WHERE P2.[Número Plano] = 2 AND P1.[Nome Conta] = @Plano1 ORDER BY P2.[Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Pagar_Delete_Registro]
-@N_Controle datetime = NULL,
+@NumeroControle int = NULL,
 @Loja int = NULL,
 @Deletado bit = NULL,
-@Operador varchar(255) = NULL,
-@DataDel datetime = NULL,
-@MotivoDel varchar(255) = NULL
+@OperadorDelete varchar(100) = NULL,
+@DataDelete datetime = NULL,
+@MotivoDelete varchar(255) = NULL
 AS
-DELETE FROM [Contas a Pagar] WHERE [N Controle] = @N_Controle AND [Loja] = @Loja AND [Deletado] = @Deletado AND [Operador] = @Operador
+-- the account stays, marked deleted with who, when and why
+UPDATE [Contas a Pagar] SET [Deletado] = @Deletado, [Operador Delete] = @OperadorDelete, [Data Delete] = @DataDelete, [Motivo Delete] = @MotivoDelete
+WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Existe]
-@Credor varchar(255) = NULL,
-@DataVcto datetime = NULL,
+@Credor varchar(100) = NULL,
+@DataVencimento datetime = NULL,
 @Valor decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [N Controle] FROM [Contas a Pagar]
+WHERE [Credor] = @Credor AND [Data Vencimento] = @DataVencimento AND [Valor] = @Valor AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Contas_Pagar_Filtra_DataVencimento]
-@Condicao datetime = NULL,
-@Condicao2 datetime = NULL,
+@DataInicial datetime = NULL,
+@DataFinal datetime = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Atualização] BETWEEN @Condicao AND @Condicao2
+SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histórico1], [Plano de Contas], [Plano de Contas2], [N Documento], [Data Emissão], [Valor Pagamento], [Data Pagamento] FROM [Contas a Pagar]
+WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 AND [Data Vencimento] >= @DataInicial AND [Data Vencimento] < DATEADD(day, 1, @DataFinal)
+ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histórico1], [Plano de Contas], [Plano de Contas2], [N Documento], [Data Emissão], [Valor Pagamento], [Data Pagamento] FROM [Contas a Pagar]
+WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+AND ((@Pesquisa = 'Nº Controle' AND [N Controle] = @BuscaRapida) OR (@Pesquisa = 'Valor' AND [Valor] = @BuscaRapida))
+ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [N Controle], [Pagamento], [Data Vencimento], [Credor], [Valor], [Histórico1], [Plano de Contas], [Plano de Contas2], [N Documento], [Data Emissão], [Valor Pagamento], [Data Pagamento] FROM [Contas a Pagar]
+WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+AND ((@Pesquisa = 'Credor' AND [Credor] LIKE @BuscaRapida) OR (@Pesquisa = 'Histórico' AND [Histórico1] LIKE @BuscaRapida) OR (@Pesquisa = 'Nº Documento' AND [N Documento] LIKE @BuscaRapida))
+ORDER BY [Data Vencimento], [N Controle]
 GO
 CREATE PROCEDURE [Contas_Pagar_Inserir_Registro_01_28]
-@GUID varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Emissao datetime = NULL,
-@ValidaFimSemana datetime = NULL,
-@Credor varchar(255) = NULL,
+@GUID varchar(50) = NULL,
+@Operador varchar(100) = NULL,
+@DataEmissao datetime = NULL,
+@DataVencimento datetime = NULL,
+@Credor varchar(100) = NULL,
 @Valor decimal(18,4) = NULL,
-@p7 varchar(255) = NULL,
-@N_Documento varchar(255) = NULL,
-@Investimento varchar(255) = NULL,
-@CodigoBarra varchar(255) = NULL,
-@PlanoConta1 varchar(255) = NULL,
-@PlanoConta2 varchar(255) = NULL,
+@Banco varchar(100) = NULL,
+@NumeroDocumento varchar(100) = NULL,
+@Investimento bit = NULL,
+@CodigoBarras varchar(100) = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
 @Historico varchar(255) = NULL,
 @Loja int = NULL,
 @Compra bit = NULL,
-@NumeroPedido decimal(18,4) = NULL,
-@Frete decimal(18,4) = NULL,
-@CNPJ varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@UF varchar(255) = NULL,
-@Modelo_NF varchar(255) = NULL,
-@Serie_NF varchar(255) = NULL,
-@Subserie_NF varchar(255) = NULL,
-@CFOP varchar(255) = NULL,
-@Base_Calculo_ICMS decimal(18,4) = NULL,
-@Isenta_ou_nao_Tributada bit = NULL,
+@NumeroPedido int = NULL,
+@Frete bit = NULL,
+@CNPJ varchar(20) = NULL,
+@IE varchar(20) = NULL,
+@UF varchar(2) = NULL,
+@ModeloNF varchar(100) = NULL,
+@SerieNF varchar(100) = NULL,
+@SubserieNF varchar(100) = NULL,
+@CFOP varchar(100) = NULL,
+@BaseCalculoICMS decimal(18,4) = NULL,
+@IsentaNaoTributada decimal(18,4) = NULL,
 @OutrasDespesas decimal(18,4) = NULL,
-@Modalidade_Frete varchar(255) = NULL,
-@Valor_ICMS decimal(18,4) = NULL,
-@N_Controle_Recebimento int = NULL
+@ModalidadeFrete varchar(100) = NULL,
+@ValorICMS decimal(18,4) = NULL,
+@NumeroControleRecebimento int = NULL
 AS
-INSERT INTO [Contas a Pagar] ([GUID], [Operador], [Data Emissão], [Data Vencimento], [Credor], [Valor], [Banco], [N Documento], [Investimento], [Código Barras], [Plano de Contas], [Plano de Contas2], [Histórico1], [Loja], [Compra], [Nº Pedido], [Frete], [CNPJ], [IE], [UF], [Modelo NF], [Serie NF], [Subserie NF], [CFOP], [Base Calculo ICMS], [Isenta ou nao-Tributada], [Modalidade Frete], [Valor ICMS], [N Controle Recebimento]) VALUES (@GUID, @Operador, @Emissao, @ValidaFimSemana, @Credor, @Valor, @p7, @N_Documento, @Investimento, @CodigoBarra, @PlanoConta1, @PlanoConta2, @Historico, @Loja, @Compra, @NumeroPedido, @Frete, @CNPJ, @IE, @UF, @Modelo_NF, @Serie_NF, @Subserie_NF, @CFOP, @Base_Calculo_ICMS, @Isenta_ou_nao_Tributada, @Modalidade_Frete, @Valor_ICMS, @N_Controle_Recebimento)
+INSERT INTO [Contas a Pagar] ([GUID], [Operador], [Data Emissão], [Data Vencimento], [Credor], [Valor], [Banco], [N Documento], [Investimento], [Código Barras], [Plano de Contas], [Plano de Contas2], [Histórico1], [Loja], [Compra], [Nº Pedido], [Frete], [CNPJ], [IE], [UF], [Modelo NF], [Serie NF], [Subserie NF], [CFOP], [Base Calculo ICMS], [Isenta ou nao-Tributada], [Outras], [Modalidade Frete], [Valor ICMS], [N Controle Recebimento], [Data Registro], [Data Atualização], [Pagamento], [Deletado])
+VALUES (@GUID, @Operador, @DataEmissao, @DataVencimento, @Credor, @Valor, @Banco, @NumeroDocumento, @Investimento, @CodigoBarras, @PlanoContas1, @PlanoContas2, @Historico, @Loja, @Compra, @NumeroPedido, @Frete, @CNPJ, @IE, @UF, @ModeloNF, @SerieNF, @SubserieNF, @CFOP, @BaseCalculoICMS, @IsentaNaoTributada, @OutrasDespesas, @ModalidadeFrete, @ValorICMS, @NumeroControleRecebimento, GETDATE(), GETDATE(), 0, 0)
 GO
 CREATE PROCEDURE [Contas_Pagar_Pagamento]
-@N_Controle datetime = NULL,
+@NumeroControle int = NULL,
 @Loja int = NULL,
 @Pagamento bit = NULL,
-@DataPgto datetime = NULL,
-@ValorPgto decimal(18,4) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Histórico1 varchar(255) = NULL,
-@ContaFinanceira decimal(18,4) = NULL,
-@Cheque varchar(255) = NULL,
-@EmissaoPgto datetime = NULL,
-@Multiplo bit = NULL
+@DataPagamento datetime = NULL,
+@ValorPagamento decimal(18,4) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@Historico varchar(255) = NULL,
+@CodigoContaFinanceira int = NULL,
+@Cheque varchar(100) = NULL,
+@EmissaoPagamento datetime = NULL,
+@PagamentoMultiplo bit = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Atualização] BETWEEN @DataPgto AND @EmissaoPgto
+UPDATE [Contas a Pagar] SET [Pagamento] = @Pagamento, [Data Pagamento] = @DataPagamento, [Valor Pagamento] = @ValorPagamento, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Histórico1] = @Historico, [Código Conta] = @CodigoContaFinanceira, [Cheque] = @Cheque, [Emissão Pagamento] = @EmissaoPagamento, [Pagamento Multiplo] = @PagamentoMultiplo
+WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Pagamento_Seleciona_Contas_Bancarias]
 @Loja int = NULL
@@ -8443,48 +8692,49 @@ AS
 SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Contas_Pagar_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL,
+@NumeroControle int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Contas a Pagar] WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL,
+@GUID varchar(50) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Contas a Pagar] WHERE [GUID] = @GUID AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Pagar_Update_Registro_01_28]
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Data_Emissão datetime = NULL,
-@DataVcto datetime = NULL,
-@Credor varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@DataEmissao datetime = NULL,
+@DataVencimento datetime = NULL,
+@Credor varchar(100) = NULL,
 @Valor decimal(18,4) = NULL,
-@Banco varchar(255) = NULL,
-@N_Documento varchar(255) = NULL,
-@Investimento varchar(255) = NULL,
-@Código_Barras float = NULL,
-@PlanoContas1 varchar(255) = NULL,
-@Plano_de_Contas2 varchar(255) = NULL,
+@Banco varchar(100) = NULL,
+@NumeroDocumento varchar(100) = NULL,
+@Investimento bit = NULL,
+@CodigoBarras varchar(100) = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
 @Historico varchar(255) = NULL,
-@NumeroControle decimal(18,4) = NULL,
+@NumeroControle int = NULL,
 @Loja int = NULL,
-@Frete decimal(18,4) = NULL,
-@CNPJ varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@UF varchar(255) = NULL,
-@Modelo_NF varchar(255) = NULL,
-@Serie_NF varchar(255) = NULL,
-@Subserie_NF varchar(255) = NULL,
-@CFOP varchar(255) = NULL,
-@Base_Calculo_ICMS decimal(18,4) = NULL,
-@Isenta decimal(18,4) = NULL,
-@Outras varchar(255) = NULL,
-@Modalidade decimal(18,4) = NULL,
-@Valor_ICMS decimal(18,4) = NULL
+@Frete bit = NULL,
+@CNPJ varchar(20) = NULL,
+@IE varchar(20) = NULL,
+@UF varchar(2) = NULL,
+@ModeloNF varchar(100) = NULL,
+@SerieNF varchar(100) = NULL,
+@SubserieNF varchar(100) = NULL,
+@CFOP varchar(100) = NULL,
+@BaseCalculoICMS decimal(18,4) = NULL,
+@IsentaNaoTributada decimal(18,4) = NULL,
+@OutrasDespesas decimal(18,4) = NULL,
+@ModalidadeFrete varchar(100) = NULL,
+@ValorICMS decimal(18,4) = NULL
 AS
-UPDATE [Contas a Pagar] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Data Emissão] = @Data_Emissão, [Credor] = @Credor, [Valor] = @Valor, [Banco] = @Banco, [N Documento] = @N_Documento, [Investimento] = @Investimento, [Plano de Contas2] = @Plano_de_Contas2, [Frete] = @Frete, [CNPJ] = @CNPJ, [IE] = @IE, [UF] = @UF, [Modelo NF] = @Modelo_NF, [Serie NF] = @Serie_NF, [Subserie NF] = @Subserie_NF, [CFOP] = @CFOP, [Base Calculo ICMS] = @Base_Calculo_ICMS, [Outras] = @Outras, [Valor ICMS] = @Valor_ICMS WHERE [Código Barras] = @Código_Barras AND [Loja] = @Loja
+UPDATE [Contas a Pagar] SET [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Data Emissão] = @DataEmissao, [Data Vencimento] = @DataVencimento, [Credor] = @Credor, [Valor] = @Valor, [Banco] = @Banco, [N Documento] = @NumeroDocumento, [Investimento] = @Investimento, [Código Barras] = @CodigoBarras, [Plano de Contas] = @PlanoContas1, [Plano de Contas2] = @PlanoContas2, [Histórico1] = @Historico, [Frete] = @Frete, [CNPJ] = @CNPJ, [IE] = @IE, [UF] = @UF, [Modelo NF] = @ModeloNF, [Serie NF] = @SerieNF, [Subserie NF] = @SubserieNF, [CFOP] = @CFOP, [Base Calculo ICMS] = @BaseCalculoICMS, [Isenta ou nao-Tributada] = @IsentaNaoTributada, [Outras] = @OutrasDespesas, [Modalidade Frete] = @ModalidadeFrete, [Valor ICMS] = @ValorICMS
+WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Reimpressas_Inserir]
 @Cupom decimal(18,4) = NULL,
@@ -8508,9 +8758,11 @@ AS
 SELECT * FROM [Contas Fechadas] WHERE [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [ContasFinanceiras_Carrega_BancosBacen]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Contas Financeiras]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Codigo], [Descricao] FROM [BancosBacen] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Descricao] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Controle_Tablita_Carrega_Grade_Funcionario]
 AS
@@ -8527,30 +8779,43 @@ AS
 SELECT * FROM [Controle Tablita]
 GO
 CREATE PROCEDURE [ControleAcessoDelete]
-@operador decimal(18,4) = NULL,
-@p2 decimal(18,4) = NULL,
-@Loja int = NULL
+@Operador int = 0,
+@Terminal int = 0,
+@Loja int = NULL,
+@PED bit = 0
 AS
-SELECT * FROM [Controle Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Operador 0: any operator's session on @Terminal; @Terminal 0: the operator's session on any terminal
+DELETE FROM [Controle Acesso]
+WHERE (ISNULL(@Operador, 0) = 0 OR [Código Funcionário] = @Operador)
+AND (ISNULL(@Terminal, 0) = 0 OR [Terminal] = @Terminal)
+AND (@Loja IS NULL OR [Loja] = @Loja)
+AND ISNULL([PED], 0) = ISNULL(@PED, 0)
 GO
 CREATE PROCEDURE [ControleAcessoInsert]
-@operador decimal(18,4) = NULL,
-@guid_value varchar(255) = NULL,
-@TerminalNumero decimal(18,4) = NULL,
+@Operador int = NULL,
+@GUID varchar(50) = NULL,
+@Terminal int = NULL,
 @Loja int = NULL,
-@getPed bit = NULL
+@PED bit = 0
 AS
-SELECT * FROM [Controle Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (@Operador, @GUID, @Terminal, @Loja, ISNULL(@PED, 0), GETDATE())
 GO
 CREATE PROCEDURE [ControleAcessoSelect]
-@p1 decimal(18,4) = NULL,
-@TerminalNumero decimal(18,4) = NULL,
+@Operador int = 0,
+@Terminal int = 0,
 @Loja int = NULL,
-@getPed bit = NULL,
-@ModoSistema bit = NULL,
-@ModoSistema2 bit = NULL
+@PED bit = 0,
+@VendaBalcao bit = 0,
+@VendaMesa bit = 0,
+@VendaEntrega bit = 0
 AS
-SELECT * FROM [Controle Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Operador 0: any operator; @Terminal 0: any terminal; @Loja NULL: any store
+-- unused: @VendaBalcao @VendaMesa @VendaEntrega (a terminal holds one session whatever the sale screen)
+SELECT [Código Funcionário], [Terminal], [GUID], [Data/Hora] FROM [Controle Acesso]
+WHERE (ISNULL(@Operador, 0) = 0 OR [Código Funcionário] = @Operador)
+AND (ISNULL(@Terminal, 0) = 0 OR [Terminal] = @Terminal)
+AND (@Loja IS NULL OR [Loja] = @Loja)
+AND ISNULL([PED], 0) = ISNULL(@PED, 0)
 GO
 CREATE PROCEDURE [CotacaodePrecos_Insert]
 @Código_Cotação int = NULL,
@@ -8593,42 +8858,44 @@ INSERT INTO [Cotação Lojas] ([Código Cotação]) VALUES (@Código_Cotação)
 GO
 CREATE PROCEDURE [CST_Carrega_Grade]
 AS
-SELECT * FROM [CST]
+SELECT [Código CST], [Nome CST], [CSOSN_Entrada], [Operador], [Data Atualização] FROM [CST] ORDER BY [CSOSN_Entrada], [Código CST]
 GO
 CREATE PROCEDURE [CST_Deleta_Registro]
-@Codigo int = NULL
+@CodigoCST int = NULL
 AS
-DELETE FROM [CST] WHERE [Codigo] = @Codigo
+DELETE FROM [CST] WHERE [Código CST] = @CodigoCST
 GO
 CREATE PROCEDURE [CST_Filtra_Grade]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [CST]
+SELECT [Código CST], [Nome CST], [CSOSN_Entrada], [Operador], [Data Atualização] FROM [CST]
+WHERE (@Pesquisa = 'Código CST' AND [Código CST] = @BuscaRapida) OR (@Pesquisa = 'Nome CST' AND [Nome CST] LIKE @BuscaRapida)
+ORDER BY [CSOSN_Entrada], [Código CST]
 GO
 CREATE PROCEDURE [CST_Inserir_Registro]
-@Codigo int = NULL,
-@Nome_CST varchar(255) = NULL,
-@p3 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@CSOSN bit = NULL
+@CodigoCST int = NULL,
+@NomeCST varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@CSOSN bit = 0
 AS
-INSERT INTO [CST] ([Codigo], [Nome CST], [Operador]) VALUES (@Codigo, @Nome_CST, @Operador)
+INSERT INTO [CST] ([Código CST], [Nome CST], [Data Atualização], [Operador], [CSOSN_Entrada]) VALUES (@CodigoCST, @NomeCST, @DataAtualizacao, @Operador, @CSOSN)
 GO
 CREATE PROCEDURE [CST_Seleciona_Registro]
-@Codigo int = NULL,
-@CSOSN bit = NULL
+@CodigoCST int = NULL,
+@CSOSN bit = 0
 AS
-SELECT * FROM [CST] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [CST] WHERE [Código CST] = @CodigoCST AND ISNULL([CSOSN_Entrada], 0) = @CSOSN
 GO
 CREATE PROCEDURE [CST_Update_Registro]
-@Codigo int = NULL,
-@Nome_CST varchar(255) = NULL,
-@p3 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@CSOSN bit = NULL
+@CodigoCST int = NULL,
+@NomeCST varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@CSOSN bit = 0
 AS
-UPDATE [CST] SET [Nome CST] = @Nome_CST, [Operador] = @Operador WHERE [Codigo] = @Codigo
+UPDATE [CST] SET [Nome CST] = @NomeCST, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador WHERE [Código CST] = @CodigoCST AND ISNULL([CSOSN_Entrada], 0) = @CSOSN
 GO
 CREATE PROCEDURE [Desconto_Atualiza_Infos]
 @Mesa int = NULL,
@@ -8680,8 +8947,9 @@ AS
 SELECT * FROM [Descontos Tipos]
 GO
 CREATE PROCEDURE [Descontos_Tipos_Deleta_Registro]
+@CodigoDesconto decimal(18,4) = NULL
 AS
-DELETE FROM [Descontos Tipos]
+DELETE FROM [Descontos Tipos] WHERE [Código Desconto] = @CodigoDesconto
 GO
 CREATE PROCEDURE [Descontos_Tipos_Filtra_Grade_Booleano]
 @p1 bit = NULL,
@@ -9008,59 +9276,70 @@ AS
 SELECT * FROM [Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque Auxiliar]
+SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro] WHERE [Loja] = @Loja ORDER BY [Código Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Deleta_Produto]
-@Código_Produto float = NULL,
-@GetRowCellDisplayText varchar(255) = NULL,
+@CodigoProduto float = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Estoque Auxiliar] WHERE [Código Produto] = @Código_Produto AND [Loja] = @Loja
+DELETE FROM [Estoque Auxiliar] WHERE [Código Produto] = @CodigoProduto AND [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Delete_Registro]
-@Código_Estoque decimal(18,4) = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Estoque Auxiliar] WHERE [Código Estoque] = @Código_Estoque AND [Loja] = @Loja
+DELETE FROM [Estoque Auxiliar] WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
+DELETE FROM [Estoque Cadastro] WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Filtra_Grade_Numero]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque Auxiliar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the only numeric criterion is the stock's code)
+SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro] WHERE [Loja] = @Loja AND [Código Estoque] = @BuscaRapida ORDER BY [Código Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque Auxiliar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the only text criterion is Nome Estoque)
+SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro]
+WHERE [Loja] = @Loja AND [Nome Estoque] LIKE @BuscaRapida
+ORDER BY [Código Estoque]
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Inserir_Registro]
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Nome_Estoque varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NomeEstoque varchar(100) = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Estoque Auxiliar] ([Data Atualização], [Operador], [Nome Estoque], [Loja]) VALUES (@Data_Atualização, @Operador, @Nome_Estoque, @Loja)
+DECLARE @CodigoEstoque decimal(18,4)
+SELECT @CodigoEstoque = ISNULL(MAX([Código Estoque]), 0) + 1 FROM [Estoque Cadastro] WHERE [Loja] = @Loja
+INSERT INTO [Estoque Cadastro] ([Código Estoque], [Nome Estoque], [Loja], [Operador], [Data Atualização]) VALUES (@CodigoEstoque, @NomeEstoque, @Loja, @Operador, @DataAtualizacao)
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Seleciona_Registro]
-@Código int = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL,
-@Maximo bit = NULL
+@Maximo bit = 0
 AS
-SELECT * FROM [Estoque Auxiliar] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- @Maximo 1: the last stock saved in the store
+IF @Maximo = 1
+SELECT @CodigoEstoque = MAX([Código Estoque]) FROM [Estoque Cadastro] WHERE [Loja] = @Loja
+SELECT * FROM [Estoque Cadastro] WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Update_Registro]
-@Código_Estoque decimal(18,4) = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Nome_Estoque varchar(255) = NULL
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NomeEstoque varchar(100) = NULL
 AS
-UPDATE [Estoque Auxiliar] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Nome Estoque] = @Nome_Estoque WHERE [Código Estoque] = @Código_Estoque AND [Loja] = @Loja
+UPDATE [Estoque Cadastro] SET [Nome Estoque] = @NomeEstoque, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Baixa_Estoque]
 @COD_PROD varchar(255) = NULL,
@@ -9223,63 +9502,80 @@ AS
 SELECT [Código Composição], [Quantidade] FROM [Composições] WHERE [Código Composto] = @ProdutoNivel_1 AND [LOJA] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque]
+SELECT T.[Contador], T.[Terminal], T.[Local Produção], E.[Nome Estoque], T.[Operador], T.[Código Estoque], T.[Data Atualização]
+FROM [Estoque Terminais] T LEFT JOIN [Estoque Cadastro] E ON E.[Código Estoque] = T.[Código Estoque] AND E.[Loja] = T.[Loja]
+WHERE T.[Loja] = @Loja ORDER BY T.[Terminal], T.[Local Produção]
 GO
 CREATE PROCEDURE [Estoque_Terminais_Delete]
 @Contador int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Estoque] WHERE [Contador] = @Contador AND [Loja] = @Loja
+DELETE FROM [Estoque Terminais] WHERE [Contador] = @Contador AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Filtra_Grade_Numero]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the only numeric criterion is Terminal)
+SELECT T.[Contador], T.[Terminal], T.[Local Produção], E.[Nome Estoque], T.[Operador], T.[Código Estoque], T.[Data Atualização]
+FROM [Estoque Terminais] T LEFT JOIN [Estoque Cadastro] E ON E.[Código Estoque] = T.[Código Estoque] AND E.[Loja] = T.[Loja]
+WHERE T.[Loja] = @Loja AND T.[Terminal] = @BuscaRapida ORDER BY T.[Terminal], T.[Local Produção]
 GO
 CREATE PROCEDURE [Estoque_Terminais_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT T.[Contador], T.[Terminal], T.[Local Produção], E.[Nome Estoque], T.[Operador], T.[Código Estoque], T.[Data Atualização]
+FROM [Estoque Terminais] T LEFT JOIN [Estoque Cadastro] E ON E.[Código Estoque] = T.[Código Estoque] AND E.[Loja] = T.[Loja]
+WHERE T.[Loja] = @Loja
+AND ((@Pesquisa = 'Ponto de Produção' AND T.[Local Produção] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Nome Estoque' AND E.[Nome Estoque] LIKE @BuscaRapida))
+ORDER BY T.[Terminal], T.[Local Produção]
 GO
 CREATE PROCEDURE [Estoque_Terminais_Inserir]
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
 @Terminal int = NULL,
-@PontoProducao varchar(255) = NULL,
-@Estoque decimal(18,4) = NULL,
+@LocalProducao varchar(100) = NULL,
+@CodigoEstoque decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Estoque] ([Data Atualização], [Operador], [Terminal], [Loja]) VALUES (@Data_Atualização, @Operador, @Terminal, @Loja)
+INSERT INTO [Estoque Terminais] ([Data Atualização], [Operador], [Terminal], [Local Produção], [Código Estoque], [Loja])
+VALUES (@DataAtualizacao, @Operador, @Terminal, @LocalProducao, @CodigoEstoque, @Loja)
 GO
 CREATE PROCEDURE [Estoque_Terminais_Seleciona_Registro]
 @Contador int = NULL,
 @Loja int = NULL,
 @Maximo bit = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Contador IS NULL OR [Contador] = @Contador) AND (@Loja IS NULL OR [Loja] = @Loja)
+IF @Maximo = 1
+SELECT @Contador = MAX([Contador]) FROM [Estoque Terminais] WHERE [Loja] = @Loja
+SELECT T.[Contador], T.[Terminal], T.[Local Produção], E.[Nome Estoque], T.[Operador], T.[Código Estoque], T.[Data Atualização]
+FROM [Estoque Terminais] T LEFT JOIN [Estoque Cadastro] E ON E.[Código Estoque] = T.[Código Estoque] AND E.[Loja] = T.[Loja]
+WHERE T.[Contador] = @Contador AND T.[Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Update]
 @Contador int = NULL,
 @Loja int = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
 @Terminal int = NULL,
-@PontoProducao varchar(255) = NULL,
-@Estoque decimal(18,4) = NULL
+@LocalProducao varchar(100) = NULL,
+@CodigoEstoque decimal(18,4) = NULL
 AS
-UPDATE [Estoque] SET [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Terminal] = @Terminal WHERE [Contador] = @Contador AND [Loja] = @Loja
+UPDATE [Estoque Terminais] SET [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Terminal] = @Terminal, [Local Produção] = @LocalProducao, [Código Estoque] = @CodigoEstoque
+WHERE [Contador] = @Contador AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Verifica_Repetido]
 @Terminal int = NULL,
-@PontoProducao varchar(255) = NULL,
+@LocalProducao varchar(100) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Contador] FROM [Estoque Terminais] WHERE [Terminal] = @Terminal AND [Local Produção] = @LocalProducao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Update_Registro_01_30]
 @Nome_Produto varchar(255) = NULL,
@@ -9746,225 +10042,274 @@ AS
 UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento]
+SELECT F.[Código Forma Pagamento], F.[Nome Forma Pagamento], C.[Nome Conta], F.[Plano de Contas 1], F.[Plano de Contas 2], F.[Conta p/ Depósito], F.[Operador]
+FROM [Formas de Pagamento] F LEFT JOIN [Contas Financeiras] C ON C.[Código Conta] = F.[Conta p/ Depósito] AND C.[Loja] = F.[Loja]
+WHERE F.[Loja] = @Loja ORDER BY F.[Nome Forma Pagamento]
 GO
 CREATE PROCEDURE [Formas_Pagamento_Deleta_Registro]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [Formas de Pagamento] WHERE [Loja] = @Loja
+DELETE FROM [Formas de Pagamento] WHERE [Código Forma Pagamento] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Conta_Deposito]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida2 decimal(18,4) = NULL,
+@Pesquisa varchar(100) = NULL,
+@ContaDeposito int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the criterion is always Conta p/ Depósito)
+SELECT F.[Código Forma Pagamento], F.[Nome Forma Pagamento], C.[Nome Conta], F.[Plano de Contas 1], F.[Plano de Contas 2], F.[Conta p/ Depósito], F.[Operador]
+FROM [Formas de Pagamento] F LEFT JOIN [Contas Financeiras] C ON C.[Código Conta] = F.[Conta p/ Depósito] AND C.[Loja] = F.[Loja]
+WHERE F.[Loja] = @Loja AND F.[Conta p/ Depósito] = @ContaDeposito ORDER BY F.[Nome Forma Pagamento]
 GO
 CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Numero]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL,
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Pesquisa (the only numeric criterion is Código)
+SELECT F.[Código Forma Pagamento], F.[Nome Forma Pagamento], C.[Nome Conta], F.[Plano de Contas 1], F.[Plano de Contas 2], F.[Conta p/ Depósito], F.[Operador]
+FROM [Formas de Pagamento] F LEFT JOIN [Contas Financeiras] C ON C.[Código Conta] = F.[Conta p/ Depósito] AND C.[Loja] = F.[Loja]
+WHERE F.[Loja] = @Loja AND F.[Código Forma Pagamento] = @BuscaRapida ORDER BY F.[Nome Forma Pagamento]
 GO
 CREATE PROCEDURE [Formas_Pagamento_Filta_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT F.[Código Forma Pagamento], F.[Nome Forma Pagamento], C.[Nome Conta], F.[Plano de Contas 1], F.[Plano de Contas 2], F.[Conta p/ Depósito], F.[Operador]
+FROM [Formas de Pagamento] F LEFT JOIN [Contas Financeiras] C ON C.[Código Conta] = F.[Conta p/ Depósito] AND C.[Loja] = F.[Loja]
+WHERE F.[Loja] = @Loja
+AND ((@Pesquisa = 'Forma de Pagamento' AND F.[Nome Forma Pagamento] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Plano de Contas 1' AND F.[Plano de Contas 1] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Plano de Contas 2' AND F.[Plano de Contas 2] LIKE @BuscaRapida))
+ORDER BY F.[Nome Forma Pagamento]
 GO
 CREATE PROCEDURE [Formas_Pagamento_Inserir]
-@Pagamento varchar(255) = NULL,
-@ContaDeposito decimal(18,4) = NULL,
-@PlanoContas1 varchar(255) = NULL,
-@PlanoContas2 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@NomeFormaPagamento varchar(100) = NULL,
+@ContaDeposito int = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Formas de Pagamento] ([Operador], [Loja]) VALUES (@Operador, @Loja)
+DECLARE @Codigo int
+SELECT @Codigo = ISNULL(MAX([Código Forma Pagamento]), 0) + 1 FROM [Formas de Pagamento] WHERE [Loja] = @Loja
+INSERT INTO [Formas de Pagamento] ([Código Forma Pagamento], [Nome Forma Pagamento], [Conta p/ Depósito], [Plano de Contas 1], [Plano de Contas 2], [Operador], [Data Atualização], [Loja])
+VALUES (@Codigo, @NomeFormaPagamento, @ContaDeposito, @PlanoContas1, @PlanoContas2, @Operador, GETDATE(), @Loja)
 GO
 CREATE PROCEDURE [Formas_Pagamento_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Formas de Pagamento] WHERE [Código Forma Pagamento] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Seleciona_Registro_Maximo]
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Formas de Pagamento] WHERE [Loja] = @Loja AND [Código Forma Pagamento] = (SELECT MAX([Código Forma Pagamento]) FROM [Formas de Pagamento] WHERE [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Formas_Pagamento_Update]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL,
-@Pagamento varchar(255) = NULL,
-@ContaDeposito decimal(18,4) = NULL,
-@PlanoContas1 varchar(255) = NULL,
-@PlanoContas2 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@p8 datetime = NULL
+@NomeFormaPagamento varchar(100) = NULL,
+@ContaDeposito int = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Formas de Pagamento] SET [Operador] = @Operador WHERE [Loja] = @Loja
+UPDATE [Formas de Pagamento] SET [Nome Forma Pagamento] = @NomeFormaPagamento, [Conta p/ Depósito] = @ContaDeposito, [Plano de Contas 1] = @PlanoContas1, [Plano de Contas 2] = @PlanoContas2, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao
+WHERE [Código Forma Pagamento] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Verifica_Cadastrada]
-@Pagamento varchar(255) = NULL,
+@NomeFormaPagamento varchar(100) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Formas de Pagamento] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Forma Pagamento] FROM [Formas de Pagamento] WHERE [Nome Forma Pagamento] = @NomeFormaPagamento AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Fornecedores_Carrega_Grade]
 AS
-SELECT * FROM [Fornecedores]
+SELECT [Código Fornecedor], [Nome Fornecedor], [DDD], [Telefone], [Estado], [Cidade] FROM [Fornecedores] ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Fornecedores_Delete_Registro]
-@Código_Fornecedor int = NULL
+@CodigoFornecedor int = NULL
 AS
-DELETE FROM [Fornecedores] WHERE [Código Fornecedor] = @Código_Fornecedor
+DELETE FROM [Fornecedores] WHERE [Código Fornecedor] = @CodigoFornecedor
 GO
 CREATE PROCEDURE [Fornecedores_Filtra_Grade_Codigo]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Fornecedores]
+-- unused: @Pesquisa (the only numeric criterion is Código Fornecedor)
+SELECT [Código Fornecedor], [Nome Fornecedor], [DDD], [Telefone], [Estado], [Cidade] FROM [Fornecedores]
+WHERE [Código Fornecedor] = @BuscaRapida ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Fornecedores_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(20) = NULL
 AS
-SELECT * FROM [Fornecedores]
+SELECT [Código Fornecedor], [Nome Fornecedor], [DDD], [Telefone], [Estado], [Cidade] FROM [Fornecedores]
+WHERE (@Pesquisa = 'DDD' AND [DDD] = @BuscaRapida) OR (@Pesquisa = 'Telefone' AND [Telefone] = @BuscaRapida)
+ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Fornecedores_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Fornecedores]
+SELECT [Código Fornecedor], [Nome Fornecedor], [DDD], [Telefone], [Estado], [Cidade] FROM [Fornecedores]
+WHERE (@Pesquisa = 'Nome Fornecedor' AND [Nome Fornecedor] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'UF' AND [Estado] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Cidade' AND [Cidade] LIKE @BuscaRapida)
+ORDER BY [Nome Fornecedor]
 GO
 CREATE PROCEDURE [Fornecedores_Inserir_Registro]
-@GUID varchar(255) = NULL,
-@Nome_Fornecedor varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Endereço varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@CEP varchar(255) = NULL,
-@DDI varchar(255) = NULL,
-@País varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
-@e_mail varchar(255) = NULL,
-@Contato varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@Mala_Direta varchar(255) = NULL,
-@Observação varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@www varchar(255) = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL,
-@Numero int = NULL,
+@GUID varchar(50) = NULL,
+@NomeFornecedor varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@DDI varchar(100) = NULL,
+@Pais varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@Email varchar(255) = NULL,
+@Contato varchar(100) = NULL,
+@CNPJ varchar(100) = NULL,
+@MalaDireta varchar(100) = NULL,
+@Observacao varchar(255) = NULL,
+@InscricaoEstadual varchar(20) = NULL,
+@www varchar(100) = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado varchar(20) = NULL,
+@Numero varchar(20) = NULL,
 @Complemento varchar(255) = NULL
 AS
-INSERT INTO [Fornecedores] ([Nome Fornecedor], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [e-mail], [Contato], [Mala Direta], [Observação], [www], [Numero], [Complemento]) VALUES (@Nome_Fornecedor, @Operador, @Endereço, @Bairro, @Cidade, @Estado, @CEP, @DDI, @País, @DDD, @Telefone, @Fax, @e_mail, @Contato, @Mala_Direta, @Observação, @www, @Numero, @Complemento)
+DECLARE @CodigoFornecedor int
+SELECT @CodigoFornecedor = ISNULL(MAX([Código Fornecedor]), 0) + 1 FROM [Fornecedores]
+INSERT INTO [Fornecedores] ([Código Fornecedor], [GUID], [Nome Fornecedor], [Operador], [Data Atualização], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [e-mail], [Contato], [CGC], [Mala Direta], [Observação], [Inscrição Estadual], [www], [Plano de Contas], [Plano de Contas 2], [IBGE Cidade], [IBGE Estado], [Numero], [Complemento])
+VALUES (@CodigoFornecedor, @GUID, @NomeFornecedor, @Operador, GETDATE(), @Endereco, @Bairro, @Cidade, @Estado, @CEP, @DDI, @Pais, @DDD, @Telefone, @Fax, @Email, @Contato, @CNPJ, @MalaDireta, @Observacao, @InscricaoEstadual, @www, @PlanoContas1, @PlanoContas2, @IBGECidade, NULLIF(@IBGEEstado, ''), NULLIF(@Numero, ''), @Complemento)
 GO
 CREATE PROCEDURE [Fornecedores_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL
+@CodigoFornecedor int = NULL
 AS
-SELECT * FROM [Fornecedores]
+SELECT * FROM [Fornecedores] WHERE [Código Fornecedor] = @CodigoFornecedor
 GO
 CREATE PROCEDURE [Fornecedores_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Fornecedores]
+SELECT * FROM [Fornecedores] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Fornecedores_Update_Registro]
-@Nome_Fornecedor varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Endereço varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@CEP varchar(255) = NULL,
-@DDI varchar(255) = NULL,
-@País varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
-@e_mail varchar(255) = NULL,
-@Contato varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@Mala_Direta varchar(255) = NULL,
-@Observação varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@www varchar(255) = NULL,
-@Código_Fornecedor int = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL,
-@Numero int = NULL,
+@NomeFornecedor varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@DDI varchar(100) = NULL,
+@Pais varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@Email varchar(255) = NULL,
+@Contato varchar(100) = NULL,
+@CNPJ varchar(100) = NULL,
+@MalaDireta varchar(100) = NULL,
+@Observacao varchar(255) = NULL,
+@InscricaoEstadual varchar(20) = NULL,
+@www varchar(100) = NULL,
+@CodigoFornecedor int = NULL,
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado varchar(20) = NULL,
+@Numero varchar(20) = NULL,
 @Complemento varchar(255) = NULL
 AS
-UPDATE [Fornecedores] SET [Nome Fornecedor] = @Nome_Fornecedor, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @País, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [e-mail] = @e_mail, [Contato] = @Contato, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [www] = @www, [Complemento] = @Complemento WHERE [Código Fornecedor] = @Código_Fornecedor AND [Numero] = @Numero
+UPDATE [Fornecedores] SET [Nome Fornecedor] = @NomeFornecedor, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Endereço] = @Endereco, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @Pais, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [e-mail] = @Email, [Contato] = @Contato, [CGC] = @CNPJ, [Mala Direta] = @MalaDireta, [Observação] = @Observacao, [Inscrição Estadual] = @InscricaoEstadual, [www] = @www, [Plano de Contas] = @PlanoContas1, [Plano de Contas 2] = @PlanoContas2, [IBGE Cidade] = @IBGECidade, [IBGE Estado] = NULLIF(@IBGEEstado, ''), [Numero] = NULLIF(@Numero, ''), [Complemento] = @Complemento
+WHERE [Código Fornecedor] = @CodigoFornecedor
 GO
 CREATE PROCEDURE [FTP_GravaLog]
-@Tipo_Acao int = NULL,
-@SQL text = NULL,
-@Data_Inicio datetime = NULL,
-@Data_Termino datetime = NULL,
-@SQL2 decimal(18,4) = NULL,
-@Erro_Ftp varchar(255) = NULL
+@TipoAcao int = NULL,
+@Arquivo varchar(255) = NULL,
+@DataInicio datetime = NULL,
+@DataTermino datetime = NULL,
+@Status int = NULL,
+@ErroFtp varchar(255) = NULL
 AS
-SELECT * FROM [FTP]
+INSERT INTO [FTP] ([Tipo Acao], [Arquivo], [Data Inicio], [Data Termino], [Status], [Erro Ftp]) VALUES (@TipoAcao, @Arquivo, @DataInicio, @DataTermino, @Status, @ErroFtp)
 GO
 CREATE PROCEDURE [FTP_Inserir]
-@SQL text = NULL,
-@SQL2 varchar(255) = NULL,
-@SQL3 varchar(255) = NULL,
+@Servidor varchar(255) = NULL,
+@Usuario varchar(100) = NULL,
+@Senha varchar(100) = NULL,
 @Porta int = NULL
 AS
-INSERT INTO [FTP] ([SQL], [Porta]) VALUES (@SQL, @Porta)
+INSERT INTO [FTP Servidor] ([Servidor], [Usuario], [Senha], [Porta]) VALUES (@Servidor, @Usuario, @Senha, @Porta)
 GO
 CREATE PROCEDURE [Funcionario_Seleciona_Nome]
 @Codigo float = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Funcionários] WHERE (@Codigo IS NULL OR [Código Funcionário] = @Codigo) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Funcionarios_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários]
+SELECT [Código Funcionário], [Nome Funcionário], [Habilitado], [Comissão], [DDD], [Telefone]
+FROM [Funcionários] WHERE [Loja] = @Loja ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Delete_Registro]
-@Código_Funcionário int = NULL
+@CodigoFuncionario int = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Funcionários] WHERE [Código Funcionário] = @Código_Funcionário
+DELETE FROM [Funcionários] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Funcionarios_Filtra_Grade_Codigo]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Funcionário], [Nome Funcionário], [Habilitado], [Comissão], [DDD], [Telefone]
+FROM [Funcionários]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Código Funcionário' AND [Código Funcionário] = @BuscaRapida)
+  OR (@Pesquisa = 'Comissão' AND [Comissão] = @BuscaRapida))
+ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Filtra_Grade_Numerico]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Funcionário], [Nome Funcionário], [Habilitado], [Comissão], [DDD], [Telefone]
+FROM [Funcionários]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'DDD' AND [DDD] = @BuscaRapida)
+  OR (@Pesquisa = 'Telefone' AND [Telefone] = @BuscaRapida))
+ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários]
+-- unused: @Pesquisa (the only text criterion is Nome Funcionário)
+SELECT [Código Funcionário], [Nome Funcionário], [Habilitado], [Comissão], [DDD], [Telefone]
+FROM [Funcionários]
+WHERE [Loja] = @Loja AND [Nome Funcionário] LIKE @BuscaRapida
+ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Inserir_Registro_01_26]
 @STR varchar(255) = NULL,
@@ -10004,9 +10349,10 @@ AS
 INSERT INTO [Funcionários] ([Agente]) VALUES (@Agente)
 GO
 CREATE PROCEDURE [Funcionarios_Seleciona_Registro]
-@Codigo float = NULL
+@CodigoFuncionario int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [Funcionários] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Funcionarios_Update_Registro_01_26]
 @Nome_Funcionário varchar(255) = NULL,
@@ -10046,49 +10392,57 @@ AS
 UPDATE [Funcionários] SET [Nome Funcionário] = @Nome_Funcionário, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [Telefone] = @Telefone, [Carteira Profissional] = @Carteira_Profissional, [CPF] = @CPF, [Setor] = @Setor, [Cargo] = @Cargo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Data Admissão] = @Data_Admissão, [Data Demissão] = @Data_Demissão, [Habilitado] = @Habilitado, [Observação] = @Observação, [Comissão] = @Comissão, [Tablita] = @Tablita, [Mão Touch Screen] = @Mão_Touch_Screen, [DDD] = @DDD, [Perfil] = @Perfil, [Repique] = @Repique, [Complemento] = @Complemento, [Agente] = @Agente WHERE [Código Funcionário] = @Código_Funcionário AND [Loja] = @Loja AND [Numero] = @Numero
 GO
 CREATE PROCEDURE [Funcionarios_Verifica_Codigo_Existente]
-@Código_Funcionário int = NULL,
+@CodigoFuncionario int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Funcionário] FROM [Funcionários] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Funcionarios_Verifica_Senha]
-@Código_Funcionário int = NULL
+@CodigoFuncionario int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário)
+SELECT [Código Funcionário], [Nome Funcionário], [Senha] FROM [Funcionários] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [FuncionariosAcessoDelete]
-@Código_Funcionário int = NULL,
-@GetRowCellDisplayText varchar(255) = NULL
+@CodigoFuncionario int = NULL,
+@Tela varchar(100) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários Acesso] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário)
+DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = @CodigoFuncionario AND [Tela] = @Tela AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [FuncionariosAcessoDeleteTodos]
-@Código_Funcionário int = NULL
+@CodigoFuncionario int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Funcionários Acesso] WHERE (@Código_Funcionário IS NULL OR [Código Funcionário] = @Código_Funcionário)
+DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = @CodigoFuncionario AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [FuncionariosAcessoInsert]
-@Codigo decimal(18,4) = NULL,
-@Tela varchar(255) = NULL,
-@Modulo varchar(255) = NULL,
+@CodigoFuncionario int = NULL,
+@Tela varchar(100) = NULL,
+@Modulo varchar(50) = NULL,
 @Incluir bit = NULL,
 @Gravar bit = NULL,
 @Excluir bit = NULL,
 @Visualizar bit = NULL,
-@Operador varchar(255) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- unused: @Operador (the rights table keeps no author)
+DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = @CodigoFuncionario AND [Tela] = @Tela AND [Loja] = @Loja
+INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Tela], [Modulo], [Incluir], [Gravar], [Excluir], [Visualizar], [Loja])
+VALUES (@CodigoFuncionario, @Tela, @Modulo, @Incluir, @Gravar, @Excluir, @Visualizar, @Loja)
 GO
 CREATE PROCEDURE [FuncionariosAcessoLojaDelete]
 AS
 SELECT * FROM [Funcionários Acesso]
 GO
 CREATE PROCEDURE [FuncionariosAcessoLojaInsert]
-@p1 decimal(18,4) = NULL,
+@CodigoFuncionario int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Funcionários Acesso] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the store joins the stores the employee works in (loja_usuario)
+IF NOT EXISTS (SELECT 1 FROM [loja_usuario] WHERE [usuario] = @CodigoFuncionario AND [Loja] = @Loja)
+INSERT INTO [loja_usuario] ([usuario], [Loja]) VALUES (@CodigoFuncionario, @Loja)
 GO
 CREATE PROCEDURE [FuncionariosCadastroTelasSelect]
 AS
@@ -10112,7 +10466,7 @@ CREATE PROCEDURE [GECF_Comandos_Insert]
 @guidVendaGravar varchar(255) = NULL,
 @tefPorDll bit = NULL
 AS
-INSERT INTO [G-ECF Comandos] ([Nsu], [Nº Cupom], [Finalizado]) VALUES (@Nsu, @Nº_Cupom, @Finalizado)
+INSERT INTO [G-ECF Comandos] ([Nsu], [Funcao], [Data/Hora], [Servidor G-ECF], [Nº Cupom], [Conexao], [Finalizado], [TEF], [Contra Vale], [Conta], [Tipo TEF], [Vinculado], [Nome Gerencial], [RecebimentoIniciadoNaComanda], [GuidVenda], [TefPorDll]) VALUES (@Nsu, @NumeroCodigo, @DayHour, @Servidor, @Nº_Cupom, @Conn, @Finalizado, @TEF, @CV, @Conta, @TipoTEF, @Vinculado, @NomeGerencial, @recebimentoIniciadoNaComanda, @guidVendaGravar, @tefPorDll)
 GO
 CREATE PROCEDURE [GECF_Dados_Insert]
 @arzNSU decimal(18,4) = NULL,
@@ -10210,61 +10564,69 @@ AS
 INSERT INTO [Giro de Mesas] ([Código Loja], [Data Caixa], [Mesa], [Faturamento]) VALUES (@Código_Loja, @Data_Caixa, @Mesa, @Faturamento)
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Grupo Subgrupo]
+SELECT [Código], [Grupo], [Descrição], [Operador], [Exibir na Venda], [Pedido Completo], [Ordem]
+FROM [Grupo Subgrupo] WHERE [Loja] = @Loja ORDER BY [Grupo], [Ordem], [Descrição]
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Delete_Registro]
-@Código int = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Grupo Subgrupo] WHERE [Código] = @Código
+DELETE FROM [Grupo Subgrupo] WHERE [Código] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Grupo Subgrupo]
+SELECT [Código], [Grupo], [Descrição], [Operador], [Exibir na Venda], [Pedido Completo], [Ordem]
+FROM [Grupo Subgrupo]
+WHERE [Loja] = @Loja AND ((@Pesquisa = 'Descrição' AND [Descrição] LIKE @BuscaRapida) OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida))
+ORDER BY [Grupo], [Ordem], [Descrição]
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Inserir_Registro]
-@stringSQLInsert varchar(255) = NULL,
-@FERRAMENTAS varchar(255) = NULL,
-@tabelaConsulta varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@C_Texto varchar(255) = NULL,
-@NewGuid varchar(255) = NULL,
-@tabelaConsulta2 varchar(255) = NULL,
-@p8 varchar(255) = NULL,
-@p9 bit = NULL,
-@p10 decimal(18,4) = NULL,
-@p11 bit = NULL
+@Descricao varchar(255) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Tipo varchar(100) = NULL,
+@GUID varchar(50) = NULL,
+@Loja int = NULL,
+@ExibirNaVenda bit = NULL,
+@Ordem int = NULL,
+@PedidoCompleto bit = NULL,
+@CodigoFase varchar(20) = NULL
 AS
-INSERT INTO [Grupo Subgrupo] ([Data Atualização]) VALUES (@Data_Atualização)
+-- @Tipo: GRUPO or SUBGRUPO, kept in [Grupo]
+INSERT INTO [Grupo Subgrupo] ([Descrição], [Operador], [Data Atualização], [Grupo], [GUID], [Loja], [Exibir na Venda], [Ordem], [Pedido Completo], [CodigoFase])
+VALUES (@Descricao, @Operador, @DataAtualizacao, @Tipo, @GUID, @Loja, @ExibirNaVenda, @Ordem, @PedidoCompleto, NULLIF(@CodigoFase, ''))
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Seleciona_Registro]
-@Código int = NULL,
+@Codigo int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Grupo Subgrupo] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Grupo Subgrupo] WHERE [Código] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Seleciona_Registro_GUID]
-@Código int = NULL,
+@GUID varchar(50) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Grupo Subgrupo] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Grupo Subgrupo] WHERE [GUID] = @GUID AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Update_Registro]
-@Descrição varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Grupo varchar(255) = NULL,
-@SUBGRUPO varchar(255) = NULL,
-@Código int = NULL,
+@Descricao varchar(255) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Tipo varchar(100) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL,
-@Exibir bit = NULL,
+@ExibirNaVenda bit = NULL,
 @Ordem int = NULL,
-@Pedido_Completo bit = NULL,
-@CodigoFase int = NULL
+@PedidoCompleto bit = NULL,
+@CodigoFase varchar(20) = NULL
 AS
-UPDATE [Grupo Subgrupo] SET [Descrição] = @Descrição, [Operador] = @Operador, [Data Atualização] = @Data_Atualização, [Grupo] = @Grupo, [Ordem] = @Ordem, [Pedido Completo] = @Pedido_Completo WHERE [Código] = @Código AND [Loja] = @Loja AND [CodigoFase] = @CodigoFase
+UPDATE [Grupo Subgrupo] SET [Descrição] = @Descricao, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao, [Grupo] = @Tipo, [Exibir na Venda] = @ExibirNaVenda, [Ordem] = @Ordem, [Pedido Completo] = @PedidoCompleto, [CodigoFase] = NULLIF(@CodigoFase, '')
+WHERE [Código] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Imprime_Monitor_Insert]
 @item_Codigo int = NULL,
@@ -10330,65 +10692,67 @@ AS
 UPDATE [Monitor] SET [Quantidade Produzida] = ISNULL([Quantidade Produzida], 0) + 1, [Apagado] = @deleta, [Contador Finalização] = CASE WHEN @deleta = 1 THEN (SELECT ISNULL(MAX([Contador Finalização]), 0) + 1 FROM [Monitor]) ELSE [Contador Finalização] END WHERE [Código Produto] = @codigo AND [Contador Unico] = @contador
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [IntegracaoPedidosOnline]
+SELECT [CodigoIntegracao], [NomeIntegracao], [Comissao], [TipoComissao], [GerarContasAPagar], [DiaMesFechamentoFatura], [DiaMesVencimento]
+FROM [IntegracaoPedidosOnline] WHERE [Loja] = @Loja ORDER BY [CodigoIntegracao]
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Delete_Registro]
-@Codigo decimal(18,4) = NULL,
+@CodigoIntegracao int = NULL,
 @Loja int = NULL
 AS
-DELETE FROM [IntegracaoPedidosOnline] WHERE [Loja] = @Loja
+DELETE FROM [IntegracaoPedidosOnline] WHERE [CodigoIntegracao] = @CodigoIntegracao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(100) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [IntegracaoPedidosOnline] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [CodigoIntegracao], [NomeIntegracao], [Comissao], [TipoComissao], [GerarContasAPagar], [DiaMesFechamentoFatura], [DiaMesVencimento] FROM [IntegracaoPedidosOnline]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Código' AND [CodigoIntegracao] = @BuscaRapida)
+  OR (@Pesquisa = 'Nome Integração' AND [NomeIntegracao] LIKE '%' + @BuscaRapida + '%')
+  OR (@Pesquisa = 'Dia Fechamento' AND [DiaMesFechamentoFatura] = @BuscaRapida)
+  OR (@Pesquisa = 'Dia Vencimento' AND [DiaMesVencimento] = @BuscaRapida))
+ORDER BY [CodigoIntegracao]
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Inserir_Registro]
-@Codigo decimal(18,4) = NULL,
-@NomeIntegracao varchar(255) = NULL,
+@CodigoIntegracao int = NULL,
+@NomeIntegracao varchar(100) = NULL,
 @GerarContasAPagar bit = NULL,
-@TipoComissao varchar(255) = NULL,
+@TipoComissao varchar(20) = NULL,
 @Comissao decimal(18,4) = NULL,
 @DiaMesFechamentoFatura int = NULL,
 @DiaMesVencimento int = NULL,
-@null varchar(255) = NULL,
-@null2 varchar(255) = NULL,
-@null3 varchar(255) = NULL,
-@null4 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL
 AS
-INSERT INTO [IntegracaoPedidosOnline] ([NomeIntegracao], [GerarContasAPagar], [TipoComissao], [Comissao], [DiaMesFechamentoFatura], [DiaMesVencimento], [Operador], [Loja]) VALUES (@NomeIntegracao, @GerarContasAPagar, @TipoComissao, @Comissao, @DiaMesFechamentoFatura, @DiaMesVencimento, @Operador, @Loja)
+INSERT INTO [IntegracaoPedidosOnline] ([CodigoIntegracao], [NomeIntegracao], [GerarContasAPagar], [TipoComissao], [Comissao], [DiaMesFechamentoFatura], [DiaMesVencimento], [Operador], [DataAtualizacao], [Loja], [Plano Contas 1], [Plano Contas 2])
+VALUES (@CodigoIntegracao, @NomeIntegracao, @GerarContasAPagar, @TipoComissao, @Comissao, @DiaMesFechamentoFatura, @DiaMesVencimento, @Operador, GETDATE(), @Loja, @PlanoContas1, @PlanoContas2)
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL,
+@CodigoIntegracao int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [IntegracaoPedidosOnline] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [IntegracaoPedidosOnline] WHERE [CodigoIntegracao] = @CodigoIntegracao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [IntegracaoPedidosOnline_Update_Registro]
-@Codigo decimal(18,4) = NULL,
-@NomeIntegracao varchar(255) = NULL,
+@CodigoIntegracao int = NULL,
+@NomeIntegracao varchar(100) = NULL,
 @GerarContasAPagar bit = NULL,
-@TipoComissao varchar(255) = NULL,
+@TipoComissao varchar(20) = NULL,
 @Comissao decimal(18,4) = NULL,
 @DiaMesFechamentoFatura int = NULL,
 @DiaMesVencimento int = NULL,
-@null varchar(255) = NULL,
-@null2 varchar(255) = NULL,
-@null3 varchar(255) = NULL,
-@null4 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL
+@PlanoContas1 varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL
 AS
-UPDATE [IntegracaoPedidosOnline] SET [NomeIntegracao] = @NomeIntegracao, [GerarContasAPagar] = @GerarContasAPagar, [TipoComissao] = @TipoComissao, [Comissao] = @Comissao, [DiaMesFechamentoFatura] = @DiaMesFechamentoFatura, [DiaMesVencimento] = @DiaMesVencimento, [Operador] = @Operador WHERE [Loja] = @Loja
+UPDATE [IntegracaoPedidosOnline] SET [NomeIntegracao] = @NomeIntegracao, [GerarContasAPagar] = @GerarContasAPagar, [TipoComissao] = @TipoComissao, [Comissao] = @Comissao, [DiaMesFechamentoFatura] = @DiaMesFechamentoFatura, [DiaMesVencimento] = @DiaMesVencimento, [Operador] = @Operador, [DataAtualizacao] = GETDATE(), [Plano Contas 1] = @PlanoContas1, [Plano Contas 2] = @PlanoContas2
+WHERE [CodigoIntegracao] = @CodigoIntegracao AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Inventario_Fechamento_Carrega_Grade]
 AS
@@ -10484,9 +10848,11 @@ AS
 DELETE FROM [Contas Fechadas]
 GO
 CREATE PROCEDURE [Lista_Classificacao_Pontos_Franquia]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Pontos Franquia]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto] FROM [Motivos Pontos Franquia] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código Motivo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome Motivo] LIKE '%' + @Filtro + '%') ORDER BY [Código Motivo]
 GO
 CREATE PROCEDURE [Livro_Caixa_Carrega_Grade]
 @NomeConta decimal(18,4) = NULL,
@@ -10728,72 +11094,91 @@ INSERT INTO [Livros Fiscais] ([Nº Serie ECF], [EmitirLeituraMensal], [Loja], [N
 GO
 CREATE PROCEDURE [Lojas_Carrega_Grade]
 AS
-SELECT * FROM [Lojas]
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja], [DDD], [Telefone], [Estado], [Cidade] FROM [Lojas] ORDER BY [Código Loja]
 GO
 CREATE PROCEDURE [Lojas_Delete_Registro]
+@CodigoLoja int = NULL
 AS
-DELETE FROM [Lojas]
+DELETE FROM [Lojas] WHERE [Código Loja] = @CodigoLoja
 GO
 CREATE PROCEDURE [Lojas_Filtra_Grade_Codigo]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Lojas]
+-- unused: @Pesquisa (the only numeric criterion is Código Loja)
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja], [DDD], [Telefone], [Estado], [Cidade] FROM [Lojas] WHERE [Código Loja] = @BuscaRapida
 GO
 CREATE PROCEDURE [Lojas_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(20) = NULL
 AS
-SELECT * FROM [Lojas]
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja], [DDD], [Telefone], [Estado], [Cidade] FROM [Lojas]
+WHERE (@Pesquisa = 'DDD' AND [DDD] = @BuscaRapida) OR (@Pesquisa = 'Telefone' AND [Telefone] = @BuscaRapida)
+ORDER BY [Código Loja]
 GO
 CREATE PROCEDURE [Lojas_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Lojas]
+SELECT [Código Loja], [NOME LOJA] AS [Nome Loja], [DDD], [Telefone], [Estado], [Cidade] FROM [Lojas]
+WHERE (@Pesquisa = 'Nome Loja' AND [NOME LOJA] LIKE @BuscaRapida) OR (@Pesquisa = 'UF' AND [Estado] LIKE @BuscaRapida) OR (@Pesquisa = 'Cidade' AND [Cidade] LIKE @BuscaRapida)
+ORDER BY [Código Loja]
 GO
 CREATE PROCEDURE [Lojas_Inserir_Registro_01_24]
-@Loja int = NULL,
-@NOME_LOJA varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Taxa_Franquia varchar(255) = NULL,
-@Taxa_Propaganda varchar(255) = NULL,
-@Endereço varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@CEP varchar(255) = NULL,
-@DDI varchar(255) = NULL,
-@País varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@IM varchar(255) = NULL,
-@Contato varchar(255) = NULL,
-@E_mail varchar(255) = NULL,
-@Observação varchar(255) = NULL,
-@Webservice varchar(255) = NULL,
+@CodigoLoja int = NULL,
+@NomeLoja varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@TaxaFranquia varchar(100) = NULL,
+@TaxaPropaganda varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@DDI varchar(100) = NULL,
+@Pais varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@CNPJ varchar(20) = NULL,
+@InscricaoEstadual varchar(20) = NULL,
+@InscricaoMunicipal varchar(20) = NULL,
+@Contato varchar(100) = NULL,
+@Email varchar(255) = NULL,
+@Observacao varchar(255) = NULL,
+@EnderecoWebservice varchar(255) = NULL,
 @Numero int = NULL,
 @Complemento varchar(255) = NULL,
-@Razão_Social varchar(255) = NULL,
-@Ambiente varchar(255) = NULL,
-@Metragem varchar(255) = NULL,
-@Data_Abertura datetime = NULL,
-@Vencimento_Contrato varchar(255) = NULL,
-@Cidade2 decimal(18,4) = NULL,
-@Estado2 decimal(18,4) = NULL,
-@SelectedIndex decimal(18,4) = NULL,
-@usa_fli bit = NULL,
-@MODELO varchar(255) = NULL,
-@AREA varchar(255) = NULL,
-@Contabilista varchar(255) = NULL,
-@Num_NFe_Atual varchar(255) = NULL,
-@NFe_Num_Atual_NF varchar(255) = NULL,
-@x01cbNFe_Certificado varchar(255) = NULL
+@RazaoSocial varchar(100) = NULL,
+@Ambiente varchar(100) = NULL,
+@Metragem varchar(100) = NULL,
+@DataAbertura datetime = NULL,
+@VencimentoContrato varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado decimal(18,4) = NULL,
+@CRT varchar(100) = NULL,
+@UsaFLI bit = NULL,
+@ModeloLoja varchar(50) = NULL,
+@CodigoArea int = NULL,
+@CRCContador varchar(100) = NULL,
+@NFeSerie varchar(50) = NULL,
+@NFeNumeroAtual varchar(100) = NULL,
+@NFeCertificado varchar(100) = NULL,
+@AliquotaSN varchar(100) = NULL,
+@CNAE varchar(100) = NULL,
+@ReceberEmail varchar(255) = NULL,
+@NomeAgenciaBancaria varchar(100) = NULL,
+@CodigoBanco int = NULL,
+@AgenciaBancaria varchar(100) = NULL,
+@DigitoAgencia varchar(100) = NULL,
+@ContaCorrente varchar(100) = NULL,
+@DigitoContaCorrente varchar(100) = NULL,
+@NomeProprietarioContaCorrente varchar(100) = NULL,
+@DocIdentificacaoProprietarioConta varchar(100) = NULL,
+@Central bit = NULL
 AS
-INSERT INTO [Lojas] ([Loja], [NOME LOJA], [Operador], [Taxa Franquia], [Taxa Propaganda], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [CNPJ], [Contato], [E-mail], [Observação], [Numero], [Complemento], [Razão Social], [Ambiente], [Metragem], [Data Abertura], [Vencimento Contrato], [usa_fli], [MODELO], [AREA], [Num_NFe_Atual]) VALUES (@Loja, @NOME_LOJA, @Operador, @Taxa_Franquia, @Taxa_Propaganda, @Endereço, @Bairro, @Cidade, @Estado, @CEP, @DDI, @País, @DDD, @Telefone, @Fax, @CNPJ, @Contato, @E_mail, @Observação, @Numero, @Complemento, @Razão_Social, @Ambiente, @Metragem, @Data_Abertura, @Vencimento_Contrato, @usa_fli, @MODELO, @AREA, @Num_NFe_Atual)
+INSERT INTO [Lojas] ([Loja], [Data Atualização], [Código Loja], [NOME LOJA], [Operador], [Taxa Franquia], [Taxa Propaganda], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDI], [País], [DDD], [Telefone], [Fax], [CNPJ], [Inscrição Estadual], [InscricaoMunicipal], [Contato], [E-mail], [Observação], [Endereco de Webservice], [Número], [Complemento], [Razão Social], [Ambiente], [Metragem], [Data Abertura], [Vencimento Contrato], [IBGE Cidade], [IBGE Estado], [CRT], [usa_fli], [ID_MODELOLOJA], [CODIGO_AREA], [CRC_Contador], [SERIE], [Num_NFe_Atual], [NOMECERTIFICADO], [AliquotaSN], [CNAE], [ReceberEmail], [NomeAgenciaBancaria], [CodigoBanco], [AgenciaBancaria], [DigitoAgencia], [ContaCorrente], [DigitoContaCorrente], [NomeProprietarioContaCorrente], [DocIdentificacaoProprietarioConta], [Central])
+VALUES (@CodigoLoja, GETDATE(), @CodigoLoja, @NomeLoja, @Operador, @TaxaFranquia, @TaxaPropaganda, @Endereco, @Bairro, @Cidade, @Estado, @CEP, @DDI, @Pais, @DDD, @Telefone, @Fax, @CNPJ, @InscricaoEstadual, @InscricaoMunicipal, @Contato, @Email, @Observacao, @EnderecoWebservice, @Numero, @Complemento, @RazaoSocial, @Ambiente, @Metragem, @DataAbertura, @VencimentoContrato, @IBGECidade, @IBGEEstado, @CRT, @UsaFLI, @ModeloLoja, @CodigoArea, @CRCContador, @NFeSerie, @NFeNumeroAtual, @NFeCertificado, @AliquotaSN, @CNAE, @ReceberEmail, @NomeAgenciaBancaria, @CodigoBanco, @AgenciaBancaria, @DigitoAgencia, @ContaCorrente, @DigitoContaCorrente, @NomeProprietarioContaCorrente, @DocIdentificacaoProprietarioConta, @Central)
 GO
 CREATE PROCEDURE [LOJAS_Listar]
 @Código_Loja int = NULL
@@ -10801,80 +11186,110 @@ AS
 SELECT * FROM [Lojas] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [Lojas_Seleciona_Ambiente]
-@p1 decimal(18,4) = NULL
+@CodigoLoja int = 0,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Lojas]
+-- @CodigoLoja 0: the environments of every store
+SELECT DISTINCT [Ambiente] FROM [Lojas] WHERE [Ambiente] IS NOT NULL AND (ISNULL(@CodigoLoja, 0) = 0 OR [Código Loja] = @CodigoLoja) AND (ISNULL(@Filtro, '') = '' OR [Ambiente] LIKE '%' + @Filtro + '%') ORDER BY [Ambiente]
 GO
 CREATE PROCEDURE [Lojas_Seleciona_Registro]
-@Loja int = NULL
+@CodigoLoja int = NULL
 AS
-SELECT * FROM [Lojas] WHERE (@Loja IS NULL OR [Código Loja] = @Loja)
+SELECT * FROM [Lojas] WHERE [Código Loja] = @CodigoLoja
 GO
 CREATE PROCEDURE [Lojas_Update_Registro_01_24]
-@Loja int = NULL,
-@NOME_LOJA varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@Taxa_Franquia varchar(255) = NULL,
-@Taxa_Propaganda varchar(255) = NULL,
-@Endereço varchar(255) = NULL,
-@Bairro varchar(255) = NULL,
-@Cidade varchar(255) = NULL,
-@Estado varchar(255) = NULL,
-@CEP varchar(255) = NULL,
-@DDI varchar(255) = NULL,
-@País varchar(255) = NULL,
-@DDD varchar(255) = NULL,
-@Telefone varchar(255) = NULL,
-@Fax varchar(255) = NULL,
-@CNPJ varchar(255) = NULL,
-@IE varchar(255) = NULL,
-@IM varchar(255) = NULL,
-@Contato varchar(255) = NULL,
-@E_mail varchar(255) = NULL,
-@Observação varchar(255) = NULL,
-@Webservice varchar(255) = NULL,
+@CodigoLoja int = NULL,
+@NomeLoja varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@TaxaFranquia varchar(100) = NULL,
+@TaxaPropaganda varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@DDI varchar(100) = NULL,
+@Pais varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@CNPJ varchar(20) = NULL,
+@InscricaoEstadual varchar(20) = NULL,
+@InscricaoMunicipal varchar(20) = NULL,
+@Contato varchar(100) = NULL,
+@Email varchar(255) = NULL,
+@Observacao varchar(255) = NULL,
+@EnderecoWebservice varchar(255) = NULL,
 @Numero int = NULL,
 @Complemento varchar(255) = NULL,
-@Razão_Social varchar(255) = NULL,
-@Ambiente varchar(255) = NULL,
-@Metragem varchar(255) = NULL,
-@Data_Abertura datetime = NULL,
-@Vencimento_Contrato varchar(255) = NULL,
-@Cidade2 decimal(18,4) = NULL,
-@Estado2 decimal(18,4) = NULL,
-@SelectedIndex decimal(18,4) = NULL,
-@usa_fli bit = NULL,
-@MODELO varchar(255) = NULL,
-@AREA varchar(255) = NULL,
-@Contabilista varchar(255) = NULL,
-@Num_NFe_Atual varchar(255) = NULL,
-@NFe_Num_Atual_NF varchar(255) = NULL,
-@NFe_Certificado varchar(255) = NULL
+@RazaoSocial varchar(100) = NULL,
+@Ambiente varchar(100) = NULL,
+@Metragem varchar(100) = NULL,
+@DataAbertura datetime = NULL,
+@VencimentoContrato varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado decimal(18,4) = NULL,
+@CRT varchar(100) = NULL,
+@UsaFLI bit = NULL,
+@ModeloLoja varchar(50) = NULL,
+@CodigoArea int = NULL,
+@CRCContador varchar(100) = NULL,
+@NFeSerie varchar(50) = NULL,
+@NFeNumeroAtual varchar(100) = NULL,
+@NFeCertificado varchar(100) = NULL,
+@AliquotaSN varchar(100) = NULL,
+@CNAE varchar(100) = NULL,
+@AtualizaNumeroNFe bit = NULL,
+@ReceberEmail varchar(255) = NULL,
+@NomeAgenciaBancaria varchar(100) = NULL,
+@CodigoBanco int = NULL,
+@AgenciaBancaria varchar(100) = NULL,
+@DigitoAgencia varchar(100) = NULL,
+@ContaCorrente varchar(100) = NULL,
+@DigitoContaCorrente varchar(100) = NULL,
+@NomeProprietarioContaCorrente varchar(100) = NULL,
+@DocIdentificacaoProprietarioConta varchar(100) = NULL,
+@Central bit = NULL
 AS
-UPDATE [Lojas] SET [NOME LOJA] = @NOME_LOJA, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Taxa Franquia] = @Taxa_Franquia, [Taxa Propaganda] = @Taxa_Propaganda, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @País, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [CNPJ] = @CNPJ, [Contato] = @Contato, [E-mail] = @E_mail, [Observação] = @Observação, [Complemento] = @Complemento, [Razão Social] = @Razão_Social, [Ambiente] = @Ambiente, [Metragem] = @Metragem, [Data Abertura] = @Data_Abertura, [Vencimento Contrato] = @Vencimento_Contrato, [usa_fli] = @usa_fli, [MODELO] = @MODELO, [AREA] = @AREA, [Num_NFe_Atual] = @Num_NFe_Atual WHERE [Loja] = @Loja AND [Numero] = @Numero
+-- @AtualizaNumeroNFe 1: the NF-e number was edited and is written too
+UPDATE [Lojas] SET [NOME LOJA] = @NomeLoja, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Taxa Franquia] = @TaxaFranquia, [Taxa Propaganda] = @TaxaPropaganda, [Endereço] = @Endereco, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDI] = @DDI, [País] = @Pais, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [CNPJ] = @CNPJ, [Inscrição Estadual] = @InscricaoEstadual, [InscricaoMunicipal] = @InscricaoMunicipal, [Contato] = @Contato, [E-mail] = @Email, [Observação] = @Observacao, [Endereco de Webservice] = @EnderecoWebservice, [Número] = @Numero, [Complemento] = @Complemento, [Razão Social] = @RazaoSocial, [Ambiente] = @Ambiente, [Metragem] = @Metragem, [Data Abertura] = @DataAbertura, [Vencimento Contrato] = @VencimentoContrato, [IBGE Cidade] = @IBGECidade, [IBGE Estado] = @IBGEEstado, [CRT] = @CRT, [usa_fli] = @UsaFLI, [ID_MODELOLOJA] = @ModeloLoja, [CODIGO_AREA] = @CodigoArea, [CRC_Contador] = @CRCContador, [SERIE] = @NFeSerie, [NOMECERTIFICADO] = @NFeCertificado, [AliquotaSN] = @AliquotaSN, [CNAE] = @CNAE, [ReceberEmail] = @ReceberEmail, [NomeAgenciaBancaria] = @NomeAgenciaBancaria, [CodigoBanco] = @CodigoBanco, [AgenciaBancaria] = @AgenciaBancaria, [DigitoAgencia] = @DigitoAgencia, [ContaCorrente] = @ContaCorrente, [DigitoContaCorrente] = @DigitoContaCorrente, [NomeProprietarioContaCorrente] = @NomeProprietarioContaCorrente, [DocIdentificacaoProprietarioConta] = @DocIdentificacaoProprietarioConta, [Central] = @Central
+WHERE [Código Loja] = @CodigoLoja
+IF @AtualizaNumeroNFe = 1
+UPDATE [Lojas] SET [Num_NFe_Atual] = @NFeNumeroAtual WHERE [Código Loja] = @CodigoLoja
 GO
 CREATE PROCEDURE [Lojas_Verifica_Codigo_Existente]
-@Loja int = NULL
+@CodigoLoja int = NULL
 AS
-SELECT * FROM [Lojas] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Loja] FROM [Lojas] WHERE [Código Loja] = @CodigoLoja
 GO
 CREATE PROCEDURE [LojasSelecionaRelatorios]
 AS
 SELECT * FROM [Lojas]
 GO
 CREATE PROCEDURE [Mapa_Resumo_Delete]
+@ID int = NULL
 AS
-DELETE FROM [Mapa Resumo]
+DELETE FROM [Mapa Resumo] WHERE [ID] = @ID
 GO
 CREATE PROCEDURE [Mapa_Resumo_Filter]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL,
-@p3 varchar(255) = NULL,
-@p4 varchar(255) = NULL,
-@Código_Loja int = NULL
+@Pesquisa varchar(100) = NULL,
+@Numero int = NULL,
+@Texto varchar(255) = NULL,
+@Data datetime = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Mapa Resumo] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+-- @Pesquisa picks the criterion: a number (CRZ, Nº Caixa, Nº ECF), a date (Data Movimento) or a text (Marca ECF, Nº Série ECF)
+SELECT [Data Movimento], [Nº Serie ECF], [Nº ECF], [Marca ECF], [Modelo ECF], [Tipo ECF], [COO], [CRO], [CRZ], [Data/Hora Emissao Z], [Nº Caixa], [ID]
+FROM [Mapa Resumo]
+WHERE [Código Loja] = @Loja
+AND ((@Pesquisa = 'CRZ' AND [CRZ] = @Numero)
+  OR (@Pesquisa = 'Nº Caixa' AND [Nº Caixa] = @Numero)
+  OR (@Pesquisa = 'Nº ECF' AND [Nº ECF] = @Numero)
+  OR (@Pesquisa = 'Data Movimento' AND [Data Movimento] >= @Data AND [Data Movimento] < DATEADD(day, 1, @Data))
+  OR (@Pesquisa = 'Marca ECF' AND [Marca ECF] LIKE @Texto)
+  OR (@Pesquisa = 'Nº Série ECF' AND [Nº Serie ECF] LIKE @Texto))
+ORDER BY [Data Movimento] DESC, [ID] DESC
 GO
 CREATE PROCEDURE [Mapa_Resumo_Insert]
 @ConfigDiaECF datetime = NULL,
@@ -10889,14 +11304,17 @@ AS
 INSERT INTO [Mapa Resumo] ([Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB]) VALUES (@Nº_Serie_ECF, @MF_Adicional, @Tipo_ECF, @Marca_ECF, @Modelo_ECF, @Versao_do_SB)
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select]
+@Loja int = NULL
 AS
-SELECT * FROM [Mapa Resumo]
+SELECT [Data Movimento], [Nº Serie ECF], [Nº ECF], [Marca ECF], [Modelo ECF], [Tipo ECF], [COO], [CRO], [CRZ], [Data/Hora Emissao Z], [Nº Caixa], [ID]
+FROM [Mapa Resumo] WHERE [Código Loja] = @Loja ORDER BY [Data Movimento] DESC, [ID] DESC
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select_Um]
-@Codigo varchar(255) = NULL,
-@p2 bit = NULL
+@Codigo varchar(50) = NULL,
+@PorGUID bit = 0
 AS
-SELECT * FROM [Mapa Resumo]
+-- @PorGUID 1: @Codigo is the row's GUID, 0: its ID
+SELECT * FROM [Mapa Resumo] WHERE (@PorGUID = 1 AND [GUID] = @Codigo) OR (@PorGUID = 0 AND [ID] = @Codigo)
 GO
 CREATE PROCEDURE [Mapa_Resumo_Update]
 @ID int = NULL,
@@ -10993,8 +11411,9 @@ AS
 UPDATE [Mapa Resumo] SET [Data Movimento] = @Data_Movimento, [Tipo ECF] = @Tipo_ECF, [Marca ECF] = @Marca_ECF, [Modelo ECF] = @Modelo_ECF, [CRZ] = @CRZ, [COO] = @COO, [CRO] = @CRO, [Data/Hora Emissao Z] = @Data_Hora_Emissao_Z, [Venda Bruta] = @Venda_Bruta, [Totalizador Geral] = @Totalizador_Geral, [TP 01] = @TP_01, [TP 02] = @TP_02, [TP 03] = @TP_03, [TP 04] = @TP_04, [TP 05] = @TP_05, [TP 06] = @TP_06, [TP 07] = @TP_07, [TP 08] = @TP_08, [TP 09] = @TP_09, [TP 10] = @TP_10, [TP 11] = @TP_11, [TP 12] = @TP_12, [TP 13] = @TP_13, [TP 14] = @TP_14, [TP 15] = @TP_15, [TP 16] = @TP_16, [Totalizador de Insencao de ICMS] = @Totalizador_de_Insencao_de_ICMS, [Totalizador de Nao Incidencia de ICMS] = @Totalizador_de_Nao_Incidencia_de_ICMS, [Totalizador de Substituicao Tributaria de ICMS] = @Totalizador_de_Substituicao_Tributaria_de_ICMS, [Totalizador de Insencao de ISSQN] = @Totalizador_de_Insencao_de_ISSQN, [Totalizador de Nao Incidencia de ISSQN] = @Totalizador_de_Nao_Incidencia_de_ISSQN, [Totalizador de Substituicao Tributaria de ISSQN] = @Totalizador_de_Substituicao_Tributaria_de_ISSQN, [Totalizador de Acrescimos em ICMS] = @Totalizador_de_Acrescimos_em_ICMS, [Totalizador de Acrescimos em ISSQN] = @Totalizador_de_Acrescimos_em_ISSQN, [Totalizador de Sangria] = @Totalizador_de_Sangria, [Totalizador de Suprimento] = @Totalizador_de_Suprimento, [Venda Líquida] = @Venda_Líquida WHERE [ID] = @ID AND [Nº Serie ECF] = @Nº_Serie_ECF AND [Nº Ordem Usuario] = @Nº_Ordem_Usuario
 GO
 CREATE PROCEDURE [MapaMesaSelecionaUltimoPedido]
+@Mesa int = NULL
 AS
-SELECT * FROM [pedido]
+SELECT MAX([Data/Hora]) AS [Data/Hora] FROM [Movimentação] WHERE [MESA] = @Mesa AND ISNULL([Encerrado], 0) = 0
 GO
 CREATE PROCEDURE [MapaResumo_DeletarDuplicados]
 @Function varchar(255) = NULL
@@ -11122,99 +11541,119 @@ SELECT MAX([Contador Finalização]) AS [Contador Finalização] FROM [Monitor] 
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Carrega_Grade]
 AS
-SELECT * FROM [Motivos Cancelamento]
+SELECT [Código Cancelamento], [Cancelamento], [Operador], [Data Atualização] FROM [Motivos Cancelamento] ORDER BY [Cancelamento]
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Delete_Registro]
-@Código_Cancelamento int = NULL
+@CodigoCancelamento int = NULL
 AS
-DELETE FROM [Motivos Cancelamento] WHERE [Código Cancelamento] = @Código_Cancelamento
+DELETE FROM [Motivos Cancelamento] WHERE [Código Cancelamento] = @CodigoCancelamento
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Motivos Cancelamento]
+-- unused: @Pesquisa (the only numeric criterion is Código Cancelamento)
+SELECT [Código Cancelamento], [Cancelamento], [Operador], [Data Atualização] FROM [Motivos Cancelamento]
+WHERE [Código Cancelamento] = @BuscaRapida ORDER BY [Cancelamento]
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Motivos Cancelamento]
+SELECT [Código Cancelamento], [Cancelamento], [Operador], [Data Atualização] FROM [Motivos Cancelamento]
+WHERE (@Pesquisa = 'Motivo' AND [Cancelamento] LIKE @BuscaRapida) OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida)
+ORDER BY [Cancelamento]
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Inserir_Registro]
-@NomeMotivo varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@GUID varchar(255) = NULL
+@Motivo varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@GUID varchar(50) = NULL
 AS
-INSERT INTO [Motivos Cancelamento] ([Operador]) VALUES (@Operador)
+DECLARE @CodigoCancelamento int
+SELECT @CodigoCancelamento = ISNULL(MAX([Código Cancelamento]), 0) + 1 FROM [Motivos Cancelamento]
+INSERT INTO [Motivos Cancelamento] ([Código Cancelamento], [Cancelamento], [Operador], [Data Atualização], [GUID])
+VALUES (@CodigoCancelamento, @Motivo, @Operador, GETDATE(), @GUID)
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Seleciona_Registro]
-@Código_Cancelamento int = NULL
+@CodigoCancelamento int = NULL
 AS
-SELECT * FROM [Motivos Cancelamento] WHERE (@Código_Cancelamento IS NULL OR [Código Cancelamento] = @Código_Cancelamento)
+SELECT * FROM [Motivos Cancelamento] WHERE [Código Cancelamento] = @CodigoCancelamento
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Seleciona_Registro_GUID]
-@Código_Cancelamento int = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Motivos Cancelamento] WHERE (@Código_Cancelamento IS NULL OR [Código Cancelamento] = @Código_Cancelamento)
+SELECT * FROM [Motivos Cancelamento] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Update_Registro]
-@NomeMotivo varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Código_Cancelamento int = NULL
+@Motivo varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@CodigoCancelamento int = NULL
 AS
-UPDATE [Motivos Cancelamento] SET [Operador] = @Operador, [Data Atualização] = @Data_Atualização WHERE [Código Cancelamento] = @Código_Cancelamento
+UPDATE [Motivos Cancelamento] SET [Cancelamento] = @Motivo, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao WHERE [Código Cancelamento] = @CodigoCancelamento
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Carrega_Grade]
 AS
-SELECT * FROM [Motivos Pontos Franquia]
+SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto], [Operador], [Data Atualização] FROM [Motivos Pontos Franquia] ORDER BY [Nome Motivo]
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Delete_Registro]
+@CodigoMotivo int = NULL
 AS
-DELETE FROM [Motivos Pontos Franquia]
+DELETE FROM [Motivos Pontos Franquia] WHERE [Código Motivo] = @CodigoMotivo
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Filtra_Grade_Numero]
-@Pesquisa varchar(255) = NULL,
-@Busca_Rapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida decimal(18,4) = NULL
 AS
-SELECT * FROM [Motivos Pontos Franquia]
+SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto], [Operador], [Data Atualização] FROM [Motivos Pontos Franquia]
+WHERE (@Pesquisa = 'Código' AND [Código Motivo] = @BuscaRapida) OR (@Pesquisa = 'Pontos' AND [Quantidade Ponto] = @BuscaRapida)
+ORDER BY [Nome Motivo]
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
-@Busca_Rapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Motivos Pontos Franquia]
+-- unused: @Pesquisa (the only text criterion is Motivo)
+SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto], [Operador], [Data Atualização] FROM [Motivos Pontos Franquia]
+WHERE [Nome Motivo] LIKE @BuscaRapida ORDER BY [Nome Motivo]
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Inserir_Registro]
-@p1 datetime = NULL,
-@Operador varchar(255) = NULL,
-@Nome_Motivo varchar(255) = NULL,
-@Qtde_Pontos decimal(18,4) = NULL
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NomeMotivo varchar(255) = NULL,
+@QuantidadePontos decimal(18,4) = NULL
 AS
-INSERT INTO [Motivos Pontos Franquia] ([Operador], [Nome Motivo], [Qtde Pontos]) VALUES (@Operador, @Nome_Motivo, @Qtde_Pontos)
+DECLARE @CodigoMotivo int
+SELECT @CodigoMotivo = ISNULL(MAX([Código Motivo]), 0) + 1 FROM [Motivos Pontos Franquia]
+INSERT INTO [Motivos Pontos Franquia] ([Código Motivo], [Data Atualização], [Operador], [Nome Motivo], [Quantidade Ponto])
+VALUES (@CodigoMotivo, @DataAtualizacao, @Operador, @NomeMotivo, @QuantidadePontos)
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Seleciona_Registro]
-@Codigo float = NULL,
-@Maximo bit = NULL
+@CodigoMotivo int = NULL,
+@Maximo bit = 0
 AS
-SELECT * FROM [Motivos Pontos Franquia] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+-- @Maximo 1: the last motive saved
+IF @Maximo = 1
+SELECT @CodigoMotivo = MAX([Código Motivo]) FROM [Motivos Pontos Franquia]
+SELECT * FROM [Motivos Pontos Franquia] WHERE [Código Motivo] = @CodigoMotivo
 GO
 CREATE PROCEDURE [Motivos_Pontos_Franquia_Update_Registro]
-@Código_Motivo int = NULL,
-@p2 datetime = NULL,
-@Operador varchar(255) = NULL,
-@Nome_Motivo varchar(255) = NULL,
-@Qtde_Pontos decimal(18,4) = NULL
+@CodigoMotivo int = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NomeMotivo varchar(255) = NULL,
+@QuantidadePontos decimal(18,4) = NULL
 AS
-UPDATE [Motivos Pontos Franquia] SET [Operador] = @Operador, [Nome Motivo] = @Nome_Motivo, [Qtde Pontos] = @Qtde_Pontos WHERE [Código Motivo] = @Código_Motivo
+UPDATE [Motivos Pontos Franquia] SET [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Nome Motivo] = @NomeMotivo, [Quantidade Ponto] = @QuantidadePontos
+WHERE [Código Motivo] = @CodigoMotivo
 GO
 CREATE PROCEDURE [Movimentacao_Cancela_F8]
 @MESA int = NULL,
 @Terminal int = NULL,
 @p3 bit = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
+-- unused: @p3 (the web flag its callers pass)
+DELETE FROM [Movimentação] WHERE ([MESA] = @MESA OR @MESA = 0) AND [Terminal] = @Terminal AND ([Encerrado] = 0 OR [Encerrado] IS NULL)
 GO
 CREATE PROCEDURE [Movimentacao_Desencerra_Pedido]
 @p1 decimal(18,4) = NULL,
@@ -11234,8 +11673,9 @@ AS
 SELECT * FROM [Movimentação]
 GO
 CREATE PROCEDURE [Movimentacao_Seleciona_Maximo_Contador_Inteiros]
+@Mesa int = NULL
 AS
-SELECT * FROM [Movimentação]
+SELECT ISNULL(MAX([Contador Inteiros]), 0) AS [Contador] FROM [Movimentação] WHERE [MESA] = @Mesa
 GO
 CREATE PROCEDURE [Movimentacao_Tem_Movimento]
 @p1 decimal(18,4) = NULL
@@ -11246,7 +11686,7 @@ CREATE PROCEDURE [MovimentaçãoEncerraPedido]
 @Mesa_1 int = NULL,
 @Terminal_2 int = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@Mesa_1 IS NULL OR [MESA] = @Mesa_1)
+UPDATE [Movimentação] SET [Encerrado] = 1 WHERE [MESA] = @Mesa_1 AND [Terminal] = @Terminal_2 AND ([Encerrado] = 0 OR [Encerrado] IS NULL)
 GO
 CREATE PROCEDURE [MovimentaçãoEntregarMesa]
 @MESA int = NULL,
@@ -11343,81 +11783,88 @@ INSERT INTO [NFe] ([numeroNfeOriginal], [dataNfeEmitida], [Fornecedor], [numeroN
 GO
 CREATE PROCEDURE [Observacoes_Carrega_Grade]
 AS
-SELECT * FROM [Observações]
+SELECT [Código Observação], [Observação], [Operador], [Data Atualização] FROM [Observações] ORDER BY [Observação]
 GO
 CREATE PROCEDURE [Observacoes_Carrega_Grade_Subgrupos]
-@Código_Observação int = NULL
+@CodigoObservacao int = NULL
 AS
-SELECT * FROM [Observações]
+SELECT [Subgrupo] FROM [Observações Subgrupos] WHERE [Código Observação] = @CodigoObservacao ORDER BY [Subgrupo]
 GO
 CREATE PROCEDURE [Observacoes_Carrega_Lista]
 AS
-SELECT * FROM [Observações]
+SELECT [Observação] FROM [Observações] ORDER BY [Observação]
 GO
 CREATE PROCEDURE [Observacoes_Carrega_Lista_Subgrupo]
-@SubgrupoSelect varchar(255) = NULL
+@Subgrupo varchar(100) = NULL
 AS
-SELECT * FROM [Observações]
+SELECT DISTINCT O.[Observação] FROM [Observações] O INNER JOIN [Observações Subgrupos] S ON S.[Código Observação] = O.[Código Observação]
+WHERE S.[Subgrupo] = @Subgrupo ORDER BY O.[Observação]
 GO
 CREATE PROCEDURE [Observacoes_Deleta_Subgrupo]
-@Código_Observação int = NULL,
-@p2 varchar(255) = NULL
+@CodigoObservacao int = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-DELETE FROM [Observações] WHERE [Código Observação] = @Código_Observação
+-- @Subgrupo '': every subgroup of the observation
+DELETE FROM [Observações Subgrupos] WHERE [Código Observação] = @CodigoObservacao AND (ISNULL(@Subgrupo, '') = '' OR [Subgrupo] = @Subgrupo)
 GO
 CREATE PROCEDURE [Observacoes_Delete_Registro]
-@Código_Observação int = NULL
+@CodigoObservacao int = NULL
 AS
-DELETE FROM [Observações] WHERE [Código Observação] = @Código_Observação
+DELETE FROM [Observações Subgrupos] WHERE [Código Observação] = @CodigoObservacao
+DELETE FROM [Observações] WHERE [Código Observação] = @CodigoObservacao
 GO
 CREATE PROCEDURE [Observacoes_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Observações]
+-- unused: @Pesquisa (the only numeric criterion is Código Observação)
+SELECT [Código Observação], [Observação], [Operador], [Data Atualização] FROM [Observações]
+WHERE [Código Observação] = @BuscaRapida ORDER BY [Observação]
 GO
 CREATE PROCEDURE [Observacoes_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Observações]
+SELECT [Código Observação], [Observação], [Operador], [Data Atualização] FROM [Observações]
+WHERE (@Pesquisa = 'Observação' AND [Observação] LIKE @BuscaRapida) OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida)
+ORDER BY [Observação]
 GO
 CREATE PROCEDURE [Observacoes_Inserir_Registro]
-@Código_Observação int = NULL,
-@NomeObservacao varchar(255) = NULL,
-@Operador varchar(255) = NULL
+@CodigoObservacao int = NULL,
+@Observacao varchar(255) = NULL,
+@Operador varchar(100) = NULL
 AS
-INSERT INTO [Observações] ([Código Observação], [Operador]) VALUES (@Código_Observação, @Operador)
+INSERT INTO [Observações] ([Código Observação], [Observação], [Operador], [Data Atualização]) VALUES (@CodigoObservacao, @Observacao, @Operador, GETDATE())
 GO
 CREATE PROCEDURE [Observacoes_Inserir_Subgrupo]
-@Código_Observação int = NULL,
-@Subgrupo varchar(255) = NULL
+@CodigoObservacao int = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-INSERT INTO [Observações] ([Código Observação], [Subgrupo]) VALUES (@Código_Observação, @Subgrupo)
+INSERT INTO [Observações Subgrupos] ([Código Observação], [Subgrupo]) VALUES (@CodigoObservacao, @Subgrupo)
 GO
 CREATE PROCEDURE [Observacoes_Seleciona_Registo]
-@Código int = NULL
+@CodigoObservacao int = NULL
 AS
-SELECT * FROM [Observações] WHERE (@Código IS NULL OR [Código] = @Código)
+SELECT * FROM [Observações] WHERE [Código Observação] = @CodigoObservacao
 GO
 CREATE PROCEDURE [Observacoes_Update_Registro]
-@NomeObservacao varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Código_Observação int = NULL
+@Observacao varchar(255) = NULL,
+@Operador varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@CodigoObservacao int = NULL
 AS
-UPDATE [Observações] SET [Operador] = @Operador, [Data Atualização] = @Data_Atualização WHERE [Código Observação] = @Código_Observação
+UPDATE [Observações] SET [Observação] = @Observacao, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao WHERE [Código Observação] = @CodigoObservacao
 GO
 CREATE PROCEDURE [Observacoes_Verifica_Codigo_Existente]
-@Código_Observação int = NULL
+@CodigoObservacao int = NULL
 AS
-SELECT * FROM [Observações] WHERE (@Código_Observação IS NULL OR [Código Observação] = @Código_Observação)
+SELECT [Código Observação] FROM [Observações] WHERE [Código Observação] = @CodigoObservacao
 GO
 CREATE PROCEDURE [Observacoes_Verifica_Subgrupo_Cadastrado]
-@Código_Observação int = NULL,
-@Subgrupos varchar(255) = NULL
+@CodigoObservacao int = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-SELECT * FROM [Observações] WHERE (@Código_Observação IS NULL OR [Código Observação] = @Código_Observação)
+SELECT [Subgrupo] FROM [Observações Subgrupos] WHERE [Código Observação] = @CodigoObservacao AND [Subgrupo] = @Subgrupo
 GO
 CREATE PROCEDURE [Operacao_Central_Entrega_Delete]
 @NumeroCupom decimal(18,4) = NULL,
@@ -11575,16 +12022,22 @@ AS
 SELECT * FROM [Lojas] WHERE (@LOJA IS NULL OR [Loja] = @LOJA)
 GO
 CREATE PROCEDURE [Pagamento_Seleciona_Cartoes_Credito]
-@ConsumacaoServico decimal(18,4) = NULL,
-@p2 varchar(255) = NULL
+@Loja int = NULL,
+@CodigoCartao varchar(20) = NULL
 AS
+-- @CodigoCartao '': every card of the store
 SELECT * FROM [Cartões Crédito]
+WHERE [Loja] = @Loja AND (ISNULL(@CodigoCartao, '') = '' OR [Código Cartão] = @CodigoCartao)
+ORDER BY [Nome Cartão]
 GO
 CREATE PROCEDURE [Pagamento_Seleciona_Tickets]
-@ConfigLoja decimal(18,4) = NULL,
-@Código_Ticket decimal(18,4) = NULL
+@Loja int = NULL,
+@CodigoTicket varchar(20) = NULL
 AS
-SELECT * FROM [Tickets] WHERE (@Código_Ticket IS NULL OR [Código Ticket] = @Código_Ticket)
+-- @CodigoTicket '': every ticket of the store
+SELECT * FROM [Tickets]
+WHERE [Loja] = @Loja AND (ISNULL(@CodigoTicket, '') = '' OR [Código Ticket] = @CodigoTicket)
+ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Pedido_Compra_Busca_NF]
 @NUMERO_NF int = NULL,
@@ -11934,54 +12387,65 @@ SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Plano_Contas_Carrega_Grade]
 AS
-SELECT * FROM [Plano de Contas]
+SELECT [Código Conta], [Nome Conta], [Número Plano], [Percentual Esperado], [Grupo DRE], [Plano 1], [Operador] FROM [Plano de Contas] ORDER BY [Número Plano], [Nome Conta]
 GO
 CREATE PROCEDURE [Plano_Contas_Delete_Registro]
+@CodigoConta int = NULL
 AS
-DELETE FROM [Plano de Contas]
+DELETE FROM [Plano de Contas] WHERE [Código Conta] = @CodigoConta
 GO
 CREATE PROCEDURE [Plano_Contas_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Pesquisa varchar(100) = NULL,
+@BuscaRapida int = NULL
 AS
-SELECT * FROM [Plano de Contas]
+SELECT [Código Conta], [Nome Conta], [Número Plano], [Percentual Esperado], [Grupo DRE], [Plano 1], [Operador] FROM [Plano de Contas]
+WHERE (@Pesquisa = 'Código' AND [Código Conta] = @BuscaRapida) OR (@Pesquisa = 'Número do Plano' AND [Número Plano] = @BuscaRapida)
+ORDER BY [Número Plano], [Nome Conta]
 GO
 CREATE PROCEDURE [Plano_Contas_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Plano de Contas]
+SELECT [Código Conta], [Nome Conta], [Número Plano], [Percentual Esperado], [Grupo DRE], [Plano 1], [Operador] FROM [Plano de Contas]
+WHERE (@Pesquisa = 'Nome do Plano' AND [Nome Conta] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Grupo no DRE' AND [Grupo DRE] LIKE @BuscaRapida)
+ORDER BY [Número Plano], [Nome Conta]
 GO
 CREATE PROCEDURE [Plano_Contas_Inserir_Registro]
-@GUID varchar(255) = NULL,
-@Nome varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@p4 decimal(18,4) = NULL,
-@Esperado decimal(18,4) = NULL,
-@Grupo_DRE varchar(255) = NULL
+@GUID varchar(50) = NULL,
+@NomeConta varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@NumeroPlano int = NULL,
+@PercentualEsperado decimal(18,4) = NULL,
+@GrupoDRE varchar(100) = NULL
 AS
-INSERT INTO [Plano de Contas] ([Nome], [Operador], [Grupo DRE]) VALUES (@Nome, @Operador, @Grupo_DRE)
+DECLARE @CodigoConta int
+SELECT @CodigoConta = ISNULL(MAX([Código Conta]), 0) + 1 FROM [Plano de Contas]
+INSERT INTO [Plano de Contas] ([Código Conta], [GUID], [Nome Conta], [Operador], [Data Atualização], [Número Plano], [Percentual Esperado], [Grupo DRE])
+VALUES (@CodigoConta, @GUID, @NomeConta, @Operador, GETDATE(), @NumeroPlano, @PercentualEsperado, @GrupoDRE)
 GO
 CREATE PROCEDURE [Plano_Contas_Seleciona_Registro]
-@Codigo decimal(18,4) = NULL
+@CodigoConta int = NULL
 AS
-SELECT * FROM [Plano de Contas]
+SELECT * FROM [Plano de Contas] WHERE [Código Conta] = @CodigoConta
 GO
 CREATE PROCEDURE [Plano_Contas_Seleciona_Registro_GUID]
-@Codigo varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-SELECT * FROM [Plano de Contas]
+SELECT * FROM [Plano de Contas] WHERE [GUID] = @GUID
 GO
 CREATE PROCEDURE [Plano_Contas_Update_Registro]
-@Nome varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@txt1ou2 varchar(255) = NULL,
-@Código_Conta int = NULL,
-@Esperado decimal(18,4) = NULL,
-@Grupo_DRE varchar(255) = NULL
+@NomeConta varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NumeroPlano int = NULL,
+@CodigoConta int = NULL,
+@PercentualEsperado decimal(18,4) = NULL,
+@GrupoDRE varchar(100) = NULL
 AS
-UPDATE [Plano de Contas] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Grupo DRE] = @Grupo_DRE WHERE [Código Conta] = @Código_Conta
+UPDATE [Plano de Contas] SET [Nome Conta] = @NomeConta, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Número Plano] = @NumeroPlano, [Percentual Esperado] = @PercentualEsperado, [Grupo DRE] = @GrupoDRE
+WHERE [Código Conta] = @CodigoConta
 GO
 CREATE PROCEDURE [Poduto_Marketing_Delete]
 @Codigo float = NULL,
@@ -12331,14 +12795,14 @@ CREATE PROCEDURE [Produto_Seleciona_Dados]
 @arzCodigo decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Estoque] WHERE [Código Produto] = @arzCodigo AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Produto_Seleciona_Dados_Venda]
 @Codigo_Produto_1 float = NULL,
 @Loja_2 int = NULL,
 @IncluirAdicional varchar(255) = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Codigo_Produto_1 IS NULL OR [Código Produto] = @Codigo_Produto_1) AND (@Loja_2 IS NULL OR [Loja] = @Loja_2)
+SELECT * FROM [Estoque] WHERE (@Codigo_Produto_1 IS NULL OR [Código Produto] = @Codigo_Produto_1) AND (@Loja_2 IS NULL OR [Loja] = @Loja_2)
 GO
 CREATE PROCEDURE [Produto_Seleciona_Observacao]
 @mEsa decimal(18,4) = NULL,
@@ -12387,54 +12851,74 @@ AS
 SELECT * FROM [ProdutoHappyHour]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('5', '6', '7') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CFOP] LIKE '%' + @Filtro + '%') ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP_ENTRADA]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT([Código CFOP], 1) IN ('1', '2', '3') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CFOP] LIKE '%' + @Filtro + '%') ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP_ENTRADA_MERC]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CFOP], [Nome CFOP] FROM [CFOP] WHERE LEFT(REPLACE([Código CFOP], '.', ''), 2) IN ('11', '21', '31') AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CFOP] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CFOP] LIKE '%' + @Filtro + '%') ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CodServicoAbrasf]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Codigo], [DESCRICAO] FROM [CodServicoAbrasf] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST]
-@p1 decimal(18,4) = NULL,
-@p2 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@CSOSN bit = 0,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @CSOSN 1: the CSOSN codes, 0: the CST codes; @Filtro: text the name contains
+SELECT [Código CST], [Nome CST] FROM [CST]
+WHERE ISNULL([CSOSN_Entrada], 0) = @CSOSN AND (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%')
+ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_COFINS_ENTRADA]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CST], [Nome CST] FROM [CST COFINS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_CONFIS]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CST], [Nome CST] FROM [CST COFINS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CST], [Nome CST] FROM [CST PIS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS_COFINS_NFE]
 AS
 SELECT * FROM [Produto]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS_ENTRADA]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Código CST], [Nome CST] FROM [CST PIS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Estoque_Auxiliar]
 @Produto varchar(255) = NULL,
@@ -12443,46 +12927,66 @@ AS
 SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Produtos_Carrega_Grade]
-AS
-SELECT * FROM [Produto]
-GO
-CREATE PROCEDURE [Produtos_Carrega_Grupos]
 @Loja int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Código Produto], [Nome Produto], [Grupo], [Subgrupo], [Quantidade Estoque], [Preço Venda]
+FROM [Estoque] WHERE [Loja] = @Loja ORDER BY [Código Produto]
+GO
+CREATE PROCEDURE [Produtos_Carrega_Grupos]
+@Loja int = NULL,
+@Filtro varchar(255) = ''
+AS
+SELECT [Descrição] AS [Grupo], [Código] FROM [Grupo Subgrupo] WHERE [Loja] = @Loja AND [Grupo] = 'GRUPO' AND (ISNULL(@Filtro, '') = '' OR [Descrição] LIKE '%' + @Filtro + '%') ORDER BY [Descrição]
 GO
 CREATE PROCEDURE [Produtos_Carrega_IndicadorExigibilidadeISS]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Codigo], [DESCRICAO] FROM [IndicadorExigibilidadeISS] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Lojas]
-@Licenca_Multilojas_QTDE varchar(255) = NULL,
-@Loja int = NULL,
-@Operador varchar(255) = NULL
+@QuantidadeLojasLicenca int = NULL,
+@Multilojas bit = NULL,
+@CodigoOperador int = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT L.[Código Loja], L.[NOME LOJA] AS [Nome Loja], L.[Cidade], L.[Estado], L.[DDD], L.[Telefone]
+FROM [Lojas] L
+WHERE ((@Multilojas = 1 AND (SELECT COUNT(*) FROM [Lojas] A WHERE A.[Código Loja] < L.[Código Loja]) < @QuantidadeLojasLicenca)
+   OR (ISNULL(@Multilojas, 0) = 0 AND L.[Código Loja] IN (SELECT F.[Loja] FROM [Funcionários] F WHERE F.[Código Funcionário] = @CodigoOperador)))
+AND (ISNULL(@Filtro, '') = '' OR L.[NOME LOJA] LIKE '%' + @Filtro + '%')
+ORDER BY L.[Código Loja]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NaturezaOperacaoISSQN]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [Codigo], [DESCRICAO] FROM [NaturezaOperacaoISSQN] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NaturezaReceita]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [CodigoNatureza], [DESCRICAO], [CstPisCofins], [TabelaSpedContribuicoes] FROM [NaturezaReceita] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [CodigoNatureza] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [CodigoNatureza]
 GO
 CREATE PROCEDURE [Produtos_Carrega_NCM]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [NCM], [DESCRICAO] FROM [NCM] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [NCM] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [DESCRICAO] LIKE '%' + @Filtro + '%') ORDER BY [NCM]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Subgrupos]
 @Loja int = NULL,
-@p2 varchar(255) = NULL
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Filtro: text the subgroup's name contains ('' every subgroup of the store)
+SELECT [Descrição] AS [Subgrupo], [Código] FROM [Grupo Subgrupo]
+WHERE [Loja] = @Loja AND [Grupo] = 'SUBGRUPO' AND (ISNULL(@Filtro, '') = '' OR [Descrição] LIKE '%' + @Filtro + '%')
+ORDER BY [Descrição]
 GO
 CREATE PROCEDURE [Produtos_Delete_Registro]
 @Código_Produto float = NULL
@@ -12490,27 +12994,29 @@ AS
 DELETE FROM [Produto] WHERE [Código Produto] = @Código_Produto
 GO
 CREATE PROCEDURE [Produtos_Desconto_Carrega_Grade]
-@Código_Desconto decimal(18,4) = NULL
+@CodigoDesconto decimal(18,4) = NULL
 AS
-SELECT * FROM [Produto]
+SELECT [Código Produto], [Nome Produto] FROM [Produtos Desconto] WHERE [Código Desconto] = @CodigoDesconto ORDER BY [Nome Produto]
 GO
 CREATE PROCEDURE [Produtos_Desconto_Deleta_Registro]
-@Código int = NULL,
-@p2 decimal(18,4) = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@CodigoProduto varchar(20) = ''
 AS
-DELETE FROM [Produto] WHERE [Código] = @Código
+-- @CodigoProduto '' or 0: every product of the discount
+DELETE FROM [Produtos Desconto] WHERE [Código Desconto] = @CodigoDesconto AND (ISNULL(@CodigoProduto, '') IN ('', '0') OR [Código Produto] = @CodigoProduto)
 GO
 CREATE PROCEDURE [Produtos_Desconto_Inserir]
-@Código_Desconto decimal(18,4) = NULL,
-@Código_Produto float = NULL,
-@Nome_Produto varchar(255) = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@CodigoProduto float = NULL,
+@NomeProduto varchar(100) = NULL
 AS
-INSERT INTO [Produto] ([Código Desconto], [Código Produto], [Nome Produto]) VALUES (@Código_Desconto, @Código_Produto, @Nome_Produto)
+INSERT INTO [Produtos Desconto] ([Código Desconto], [Código Produto], [Nome Produto]) VALUES (@CodigoDesconto, @CodigoProduto, @NomeProduto)
 GO
 CREATE PROCEDURE [Produtos_Desconto_Verifica_Cadastrado]
-@Código int = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@CodigoProduto float = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
+SELECT [Código Produto] FROM [Produtos Desconto] WHERE [Código Desconto] = @CodigoDesconto AND [Código Produto] = @CodigoProduto
 GO
 CREATE PROCEDURE [Produtos_Inserir_Cancelamento]
 @Mesa decimal(18,4) = NULL,
@@ -12588,8 +13094,9 @@ AS
 SELECT * FROM [Recebimentos]
 GO
 CREATE PROCEDURE [Recebimento_Deleta_Cartao_Gerado]
+@Cartao decimal(18,4) = NULL
 AS
-DELETE FROM [Recebimentos]
+DELETE FROM [Cartoes Gerados] WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @DayHour datetime = NULL,
@@ -12877,47 +13384,53 @@ AS
 SELECT * FROM [Recebimentos]
 GO
 CREATE PROCEDURE [Regiao_Cadastro_Inserir]
-@Nome_regiao varchar(255) = NULL,
-@Desc varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL
+@NomeRegiao varchar(100) = NULL,
+@DescricaoRegiao varchar(100) = NULL,
+@Operador varchar(100) = NULL
 AS
-INSERT INTO [Regiao_Cadastro] ([Nome_regiao]) VALUES (@Nome_regiao)
+DECLARE @CodigoRegiao int
+SELECT @CodigoRegiao = ISNULL(MAX([CODIGO_REGIAO]), 0) + 1 FROM [Regiao]
+INSERT INTO [Regiao] ([CODIGO_REGIAO], [NOME_REGIAO], [DESC_REGIAO], [Operador], [DT_ATUALIZACAO]) VALUES (@CodigoRegiao, @NomeRegiao, @DescricaoRegiao, @Operador, GETDATE())
 GO
 CREATE PROCEDURE [Regiao_Cadastro_Update]
-@Codigo_Regiao int = NULL,
-@Nome_regiao varchar(255) = NULL,
-@Desc varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL
+@CodigoRegiao int = NULL,
+@NomeRegiao varchar(100) = NULL,
+@DescricaoRegiao varchar(100) = NULL,
+@Operador varchar(100) = NULL
 AS
-UPDATE [Regiao_Cadastro] SET [Nome_regiao] = @Nome_regiao WHERE [Codigo_Regiao] = @Codigo_Regiao
+UPDATE [Regiao] SET [NOME_REGIAO] = @NomeRegiao, [DESC_REGIAO] = @DescricaoRegiao, [Operador] = @Operador, [DT_ATUALIZACAO] = GETDATE() WHERE [CODIGO_REGIAO] = @CodigoRegiao
 GO
 CREATE PROCEDURE [Regiao_Carrega_Grade]
 AS
-SELECT * FROM [Regiao]
+SELECT [CODIGO_REGIAO], [NOME_REGIAO], [DESC_REGIAO], [Operador], [DT_ATUALIZACAO] FROM [Regiao] ORDER BY [NOME_REGIAO]
 GO
 CREATE PROCEDURE [Regiao_Deleta_Registro]
-@CODIGO_REGIAO int = NULL
+@CodigoRegiao int = NULL
 AS
-DELETE FROM [Regiao] WHERE [CODIGO_REGIAO] = @CODIGO_REGIAO
+DELETE FROM [Regiao] WHERE [CODIGO_REGIAO] = @CodigoRegiao
 GO
 CREATE PROCEDURE [Regiao_Filtra_Grade]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Regiao]
+SELECT [CODIGO_REGIAO], [NOME_REGIAO], [DESC_REGIAO], [Operador], [DT_ATUALIZACAO] FROM [Regiao]
+WHERE (@Pesquisa = 'Nome Região' AND [NOME_REGIAO] LIKE @BuscaRapida) OR (@Pesquisa = 'Descrição Região' AND [DESC_REGIAO] LIKE @BuscaRapida)
+ORDER BY [NOME_REGIAO]
 GO
 CREATE PROCEDURE [Regiao_Seleciona_Clientes]
+@CodigoRegiao int = NULL
 AS
-SELECT * FROM [Regiao]
+SELECT [Código Cliente], [Nome Cliente] FROM [Clientes] WHERE [Codigo_Regiao] = @CodigoRegiao
 GO
 CREATE PROCEDURE [Regiao_Seleciona_NOME]
+@NomeRegiao varchar(100) = NULL
 AS
-SELECT * FROM [Regiao]
+SELECT * FROM [Regiao] WHERE [NOME_REGIAO] = @NomeRegiao
 GO
 CREATE PROCEDURE [Regiao_Seleciona_Registro]
-@CODIGO_REGIAO int = NULL
+@CodigoRegiao int = NULL
 AS
-SELECT * FROM [Regiao] WHERE (@CODIGO_REGIAO IS NULL OR [CODIGO_REGIAO] = @CODIGO_REGIAO)
+SELECT * FROM [Regiao] WHERE [CODIGO_REGIAO] = @CodigoRegiao
 GO
 CREATE PROCEDURE [Relacionamento_Financeiro_Delete]
 @Codigo_Conta_Financeira int = NULL,
@@ -13071,26 +13584,28 @@ AS
 SELECT * FROM [Status CE]
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Carrega_Grade]
-@DESCONTO decimal(18,4) = NULL
+@CodigoDesconto decimal(18,4) = NULL
 AS
-SELECT * FROM [Subgrupos Desconto]
+SELECT [Subgrupo] FROM [Subgrupos Desconto] WHERE [DESCONTO] = @CodigoDesconto ORDER BY [Subgrupo]
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Deleta_Registro]
-@Codigo float = NULL,
-@p2 varchar(255) = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@Subgrupo varchar(100) = ''
 AS
-DELETE FROM [Subgrupos Desconto] WHERE [Codigo] = @Codigo
+-- @Subgrupo '': every subgroup of the discount
+DELETE FROM [Subgrupos Desconto] WHERE [DESCONTO] = @CodigoDesconto AND (ISNULL(@Subgrupo, '') = '' OR [Subgrupo] = @Subgrupo)
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Inserir]
-@DESCONTO decimal(18,4) = NULL,
-@Subgrupo varchar(255) = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-INSERT INTO [Subgrupos Desconto] ([DESCONTO], [Subgrupo]) VALUES (@DESCONTO, @Subgrupo)
+INSERT INTO [Subgrupos Desconto] ([DESCONTO], [Subgrupo]) VALUES (@CodigoDesconto, @Subgrupo)
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Verifica_Cadastrado]
-@Codigo float = NULL
+@CodigoDesconto decimal(18,4) = NULL,
+@Subgrupo varchar(100) = NULL
 AS
-SELECT * FROM [Subgrupos Desconto] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT [Subgrupo] FROM [Subgrupos Desconto] WHERE [DESCONTO] = @CodigoDesconto AND [Subgrupo] = @Subgrupo
 GO
 CREATE PROCEDURE [Table_Live_Delete]
 @Numero_Cupom int = NULL,
@@ -13183,71 +13698,89 @@ AS
 SELECT * FROM [Ticket 1a1 ECF] WHERE (@Nº_Ticket IS NULL OR [Nº Ticket] = @Nº_Ticket)
 GO
 CREATE PROCEDURE [Tickets_Carrega_Grade]
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets]
+SELECT [Código Ticket], [Nome Ticket], [No Dias], [Desconto], [Dia da Semana], [Taxa Bancária]
+FROM [Tickets] WHERE [Loja] = @Loja ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Tickets_Delete_Registro]
-@Código_Ticket decimal(18,4) = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@CodigoTicket decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-DELETE FROM [Tickets] WHERE [Código Ticket] = @Código_Ticket
+DELETE FROM [Tickets] WHERE [Código Ticket] = @CodigoTicket AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Tickets_Filtra_Grade_Numerico]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets]
+SELECT [Código Ticket], [Nome Ticket], [No Dias], [Desconto], [Dia da Semana], [Taxa Bancária]
+FROM [Tickets]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Código Ticket' AND [Código Ticket] = @BuscaRapida)
+  OR (@Pesquisa = 'No de Dias' AND [No Dias] = @BuscaRapida)
+  OR (@Pesquisa = 'Desconto' AND [Desconto] = @BuscaRapida))
+ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Tickets_Filtra_Grade_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets]
+SELECT [Código Ticket], [Nome Ticket], [No Dias], [Desconto], [Dia da Semana], [Taxa Bancária]
+FROM [Tickets]
+WHERE [Loja] = @Loja
+AND ((@Pesquisa = 'Nome Ticket' AND [Nome Ticket] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Dia da Semana p/ Depósito' AND [Dia da Semana] LIKE @BuscaRapida)
+  OR (@Pesquisa = 'Operador' AND [Operador] LIKE @BuscaRapida))
+ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Tickets_Inserir_Registro]
-@Nome_Ticket varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@NDias decimal(18,4) = NULL,
-@DescontoOperadora decimal(18,4) = NULL,
-@Dia_da_Semana int = NULL,
-@Taxa_Bancária decimal(18,4) = NULL,
-@ConfigLoja decimal(18,4) = NULL,
-@GUID varchar(255) = NULL
+@NomeTicket varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@NumeroDias int = NULL,
+@Desconto decimal(18,4) = NULL,
+@DiaSemanaDeposito varchar(20) = NULL,
+@TaxaBancaria decimal(18,4) = NULL,
+@Loja int = NULL,
+@GUID varchar(50) = NULL
 AS
-INSERT INTO [Tickets] ([Nome Ticket], [Operador], [Dia da Semana], [Taxa Bancária]) VALUES (@Nome_Ticket, @Operador, @Dia_da_Semana, @Taxa_Bancária)
+DECLARE @CodigoTicket decimal(18,4)
+SELECT @CodigoTicket = ISNULL(MAX([Código Ticket]), 0) + 1 FROM [Tickets] WHERE [Loja] = @Loja
+INSERT INTO [Tickets] ([Código Ticket], [Nome Ticket], [Operador], [Data Atualização], [No Dias], [Desconto], [Dia da Semana], [Taxa Bancária], [Loja], [GUID])
+VALUES (@CodigoTicket, @NomeTicket, @Operador, GETDATE(), @NumeroDias, @Desconto, @DiaSemanaDeposito, @TaxaBancaria, @Loja, @GUID)
 GO
 CREATE PROCEDURE [Tickets_Seleciona_Registro]
-@Codigo float = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@CodigoTicket decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [Tickets] WHERE [Código Ticket] = @CodigoTicket AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Tickets_Seleciona_Registro_GUID]
-@Codigo float = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@GUID varchar(50) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Tickets] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [Tickets] WHERE [GUID] = @GUID AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Tickets_Update_Registro]
-@Nome_Ticket varchar(255) = NULL,
-@Data_Atualização datetime = NULL,
-@Operador varchar(255) = NULL,
-@NDias decimal(18,4) = NULL,
-@DescontoOperadora decimal(18,4) = NULL,
-@Dia_da_Semana int = NULL,
-@Taxa_Bancária decimal(18,4) = NULL,
-@Código_Ticket decimal(18,4) = NULL,
-@ConfigLoja decimal(18,4) = NULL
+@NomeTicket varchar(100) = NULL,
+@DataAtualizacao datetime = NULL,
+@Operador varchar(100) = NULL,
+@NumeroDias int = NULL,
+@Desconto decimal(18,4) = NULL,
+@DiaSemanaDeposito varchar(20) = NULL,
+@TaxaBancaria decimal(18,4) = NULL,
+@CodigoTicket decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-UPDATE [Tickets] SET [Nome Ticket] = @Nome_Ticket, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Dia da Semana] = @Dia_da_Semana, [Taxa Bancária] = @Taxa_Bancária WHERE [Código Ticket] = @Código_Ticket
+UPDATE [Tickets] SET [Nome Ticket] = @NomeTicket, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [No Dias] = @NumeroDias, [Desconto] = @Desconto, [Dia da Semana] = @DiaSemanaDeposito, [Taxa Bancária] = @TaxaBancaria
+WHERE [Código Ticket] = @CodigoTicket AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [TimesFutebol_CarregaGrade]
-@p1 varchar(255) = NULL,
-@p2 varchar(255) = NULL
+@Loja int = NULL,
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [TimesFutebol]
+SELECT [NomeTime], [Operador], [DataAtualizacao] FROM [TimesFutebol] WHERE [Código Loja] = @Loja AND (ISNULL(@Filtro, '') = '' OR [NomeTime] LIKE '%' + @Filtro + '%') ORDER BY [NomeTime]
 GO
 CREATE PROCEDURE [TimesFutebol_FiltraGrade]
 @p1 varchar(255) = NULL,
@@ -13400,38 +13933,45 @@ AS
 INSERT INTO [Transferencia Estoques] ([Código Produto], [Quantidade], [Preço], [Valor], [Operador], [Loja], [Código Transferencia], [Código Estoque Origem], [Código Estoque Destino], [Perdas], [Transferência], [Almoxarifado], [Processamento], [Loja Destino], [Transferência Loja], [Almoxarifado Composto], [Parte Composto]) VALUES (@Código_Produto, @Quantidade, @Preço, @Valor, @Operador, @Loja, @Código_Transferencia, @Código_Estoque_Origem, @Código_Estoque_Destino, @Perdas, @Transferência, @Almoxarifado, @Processamento, @Loja_Destino, @Transferência_Loja, @Almoxarifado_Composto, @Parte_Composto)
 GO
 CREATE PROCEDURE [Unidades_Carrega]
-@p1 decimal(18,4) = NULL
+@Codigo varchar(20) = '0',
+@Filtro varchar(255) = ''
 AS
-SELECT * FROM [Unidades]
+-- @Codigo 0: the whole list; @Filtro: text the list's name contains ('' every row)
+SELECT [id], [unidade], [descricao] FROM [Unidades] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [id] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [unidade] LIKE '%' + @Filtro + '%') ORDER BY [id]
 GO
 CREATE PROCEDURE [Unidades_Delete]
+@Codigo int = NULL
 AS
-DELETE FROM [Unidades]
+DELETE FROM [Unidades] WHERE [id] = @Codigo
 GO
 CREATE PROCEDURE [Unidades_Filtra]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(100) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Unidades]
+SELECT [id], [unidade], [descricao] FROM [Unidades]
+WHERE (@Pesquisa = 'Sigla' AND [unidade] LIKE @BuscaRapida) OR (@Pesquisa = 'Descrição' AND [descricao] LIKE @BuscaRapida)
+ORDER BY [unidade]
 GO
 CREATE PROCEDURE [Unidades_Inserir]
-@unidade varchar(255) = NULL,
-@descritivo varchar(255) = NULL
+@Unidade varchar(100) = NULL,
+@Descricao varchar(255) = NULL
 AS
-INSERT INTO [Unidades] ([unidade]) VALUES (@unidade)
+INSERT INTO [Unidades] ([unidade], [descricao]) VALUES (@Unidade, @Descricao)
 GO
 CREATE PROCEDURE [Unidades_Repetido]
+@Unidade varchar(100) = NULL
 AS
-SELECT * FROM [Unidades]
+SELECT [unidade] FROM [Unidades] WHERE [unidade] = @Unidade
 GO
 CREATE PROCEDURE [Unidades_Seleciona]
-@codigo decimal(18,4) = NULL
+@Codigo int = NULL
 AS
-SELECT * FROM [Unidades]
+SELECT [id], [unidade], [descricao] FROM [Unidades] WHERE [id] = @Codigo
 GO
 CREATE PROCEDURE [Unidades_Usando]
+@Unidade varchar(100) = NULL
 AS
-SELECT * FROM [Unidades]
+SELECT COUNT(*) AS [QTDEREG] FROM [Estoque] WHERE [Unidade] = @Unidade OR [Unidade Compra] = @Unidade
 GO
 CREATE PROCEDURE [Vendas_Calcula_Desconto]
 AS
@@ -13514,7 +14054,7 @@ CREATE PROCEDURE [Vendas_Geral_Inserir_Produto]
 @Serie_Fiscal_32 varchar(255) = NULL,
 @Código_Cliente_33 int = NULL,
 @Controle_34 int = NULL,
-@Troco_35 decimal(18,4) = NULL,
+@Troco_35 varchar(255) = NULL,
 @Valor_Desconto_36 decimal(18,4) = NULL,
 @Retirada_Balcão_37 bit = NULL,
 @Horario_Previsto_38 datetime = NULL,
@@ -13755,15 +14295,15 @@ CREATE PROCEDURE [Controle_Acesso_Update]
 @Terminal int = NULL,
 @Operador int = NULL
 AS
-UPDATE [Controle Acesso] SET [Código Funcionário] = @Operador, [Data/Hora] = getdate() WHERE [Código Funcionário] = @OperadorAnterior
+UPDATE [Controle Acesso] SET [Código Funcionário] = @Operador, [Data/Hora] = GETDATE() WHERE [Código Funcionário] = @OperadorAnterior AND [Terminal] = @Terminal
 GO
 INSERT INTO [Lojas] ([Código Loja], [NOME LOJA], [Razão Social], [Estado], [Cidade]) VALUES (1, 'LOJA 1', 'LOJA 1', 'SP', 'SAO PAULO')
 GO
-INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Senha], [Membro de Perfil], [Loja]) VALUES (1, 'ADMINISTRADOR', '', 0, 1)
+INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Senha], [Membro de Perfil], [Loja], [Habilitado], [Estado], [Cidade]) VALUES (1, 'ADMINISTRADOR', '', 0, 1, 1, 'SP', 'SAO PAULO')
 GO
 INSERT INTO [Configurações Balcao] ([Digitacao por Codigo no Touch]) VALUES (0)
 GO
-INSERT INTO [NFe] ([ValidarNCM_NFCe], [Homologacao_NFCe], [AssinarXML_NFCe], [ProcessamentoSincrono_NFCe], [Loja]) VALUES ('False', 'True', 'False', 'False', 1)
+INSERT INTO [NFe] ([ValidarNCM_NFCe], [Homologacao_NFCe], [AssinarXML_NFCe], [ProcessamentoSincrono_NFCe], [Loja]) VALUES (0, 1, 0, 0, 1)
 GO
 INSERT INTO [ImpressorasCodigos] ([Código Impressora], [Modelo Impressora], [Expandido], [Normal], [Corte Total], [Corte Parcial], [Centralizado], [CentralizadoFim], [Negrito], [NegritoFim], [ExpandidoFim]) VALUES (1, 'MECAF 402', '', '', 0, '', '', '', '', '', '')
 GO
@@ -13984,6 +14524,8 @@ INSERT INTO [Funcionarios Cadastro Telas] ([TELA], [MODULO]) VALUES
 ('VENDAS PRODUTOS GRUPO SUBGRUPO FORNECEDORES', 'RETAGUARDA'),
 ('VISUALIZA CAIXAS', 'RETAGUARDA'),
 ('VISUALIZA COMISSÕES', 'RETAGUARDA'),
+('VISUALIZA CUPONS DE CAIXAS FECHADOS', 'RETAGUARDA'),
+('VISUALIZA CUPONS RECEBIDOS', 'RETAGUARDA'),
 ('VISUALIZA PEDIDOS DE ENTREGA', 'RETAGUARDA'),
 ('VISUALIZA PRODUTOS VENDIDOS', 'RETAGUARDA'),
 ('VISUALIZA PRODUTOS VENDIDOS POR HORA', 'RETAGUARDA'),
@@ -13992,4 +14534,7 @@ INSERT INTO [Funcionarios Cadastro Telas] ([TELA], [MODULO]) VALUES
 ('VISUALIZA RESUMO DE MOVIMENTO', 'RETAGUARDA')
 GO
 INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Tela], [Modulo], [Loja], [Incluir], [Gravar], [Excluir], [Visualizar]) SELECT 1, [TELA], [MODULO], 1, 1, 1, 1, 1 FROM [Funcionarios Cadastro Telas]
+GO
+-- the stores operator 1 works in (the client register lists the clients of these stores)
+INSERT INTO [loja_usuario] ([usuario], [Loja]) VALUES (1, 1)
 GO

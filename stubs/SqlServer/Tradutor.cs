@@ -21,10 +21,15 @@ class Tradutor : TSqlFragmentVisitor
     /// <summary>Result columns whose T-SQL type MariaDB cannot give (CAST(x AS bit)), by name.</summary>
     public readonly Dictionary<string, Type> Forcados = new(StringComparer.OrdinalIgnoreCase);
 
+    /// <summary>Result columns that are ISNULL(bit column, ...): bit in SQL Server, a number in MariaDB; known once the query's tables are.</summary>
+    public readonly Dictionary<string, Func<bool>> ForcadosBit = new(StringComparer.OrdinalIgnoreCase);
+
     void Forcar(string coluna, ScalarExpression e)
     {
         var tipo = e switch { CastCall c => c.DataType, ConvertCall c => c.DataType, _ => null };
         if (tipo != null && Tipos.Nome(tipo) == "bit") Forcados[coluna] = typeof(bool);
+        if (e is FunctionCall f && f.FunctionName.Value.Equals("ISNULL", StringComparison.OrdinalIgnoreCase) && f.Parameters.Count == 2 && f.Parameters[0] is ColumnReferenceExpression c0)
+            ForcadosBit[coluna] = () => TipoMariaColuna(c0) is "tinyint(1)" or "bit(1)";
     }
 
     public Tradutor(TSqlFragment raiz, Executor ex)
@@ -69,7 +74,10 @@ class Tradutor : TSqlFragmentVisitor
                 case TSqlTokenType.SingleLineComment: case TSqlTokenType.MultilineComment: sb.Append(' '); break;
                 case TSqlTokenType.QuotedIdentifier: sb.Append(Q(t.Text.Substring(1, t.Text.Length - 2).Replace("]]", "]").Replace("\"\"", "\""))); break;
                 case TSqlTokenType.Variable: sb.Append(Var(t.Text)); break;
-                default: sb.Append(t.Text); break;
+                default:
+                    // T-SQL reads a number and the word after it as two tokens (WHERE x = 1ORDER BY): MariaDB needs the space
+                    if (sb.Length > 0 && char.IsDigit(sb[^1]) && t.Text.Length > 0 && char.IsLetter(t.Text[0])) sb.Append(' ');
+                    sb.Append(t.Text); break;
             }
         }
         return sb.ToString();
@@ -168,6 +176,8 @@ class Tradutor : TSqlFragmentVisitor
 
     public override void Visit(UpdateSpecification u)
     {
+        foreach (var c in u.SetClauses.OfType<AssignmentSetClause>().Where(c => c.Column != null))
+            TextoBit(c.NewValue, () => TipoMariaColuna(c.Column));
         Regra(u, () =>
         {
             var sb = new StringBuilder("UPDATE ");
@@ -220,6 +230,20 @@ class Tradutor : TSqlFragmentVisitor
         if (i.InsertSource is ExecuteInsertSource) return;
         if (i.InsertSource is ValuesInsertSource { IsDefaultValues: true }) { Regra(i, () => "INSERT INTO " + T(i.Target) + " () VALUES ()"); return; }
         Regra(i, () => "INSERT INTO " + T(i.Target) + (i.Columns.Count > 0 ? " (" + string.Join(", ", i.Columns.Select(T)) + ")" : "") + " " + T(i.InsertSource));
+        if (i.Target is NamedTableReference alvo && i.InsertSource is ValuesInsertSource v)
+            foreach (var linha in v.RowValues)
+                for (int n = 0; n < Math.Min(linha.ColumnValues.Count, i.Columns.Count); n++)
+                {
+                    string col = i.Columns[n].MultiPartIdentifier.Identifiers[^1].Value;
+                    TextoBit(linha.ColumnValues[n], () => ex.Colunas(alvo.SchemaObject.BaseIdentifier.Value).TryGetValue(col, out var t) ? t : "");
+                }
+    }
+
+    /// <summary>SQL Server converts the strings 'TRUE' and 'FALSE' written to a bit column to 1 and 0; MariaDB refuses them.</summary>
+    void TextoBit(ScalarExpression valor, Func<string> tipoColuna)
+    {
+        if (valor is StringLiteral s && s.Value.Trim() is var x && (x.Equals("true", StringComparison.OrdinalIgnoreCase) || x.Equals("false", StringComparison.OrdinalIgnoreCase)))
+            Regra(s, () => tipoColuna() is "tinyint(1)" or "bit(1)" ? (x.Equals("true", StringComparison.OrdinalIgnoreCase) ? "1" : "0") : L(s.Value));
     }
 
     // ---------- expressions ----------
@@ -251,15 +275,18 @@ class Tradutor : TSqlFragmentVisitor
     public char TipoVariavel(string nome) => ex.TipoVariavel(nome);
     public bool TemporariaExiste(string nome) => ex.Temporarias.Contains(nome);
 
-    public char TipoColuna(ColumnReferenceExpression c)
+    public char TipoColuna(ColumnReferenceExpression c) => Tipos.TipoMaria(TipoMariaColuna(c) is var t && t != "" ? t : "?");
+
+    /// <summary>MariaDB type of a column reference (as SHOW COLUMNS gives it), "" when unknown.</summary>
+    public string TipoMariaColuna(ColumnReferenceExpression c)
     {
         var ids = c.MultiPartIdentifier?.Identifiers;
-        if (ids == null) return '?';
+        if (ids == null) return "";
         string col = ids[^1].Value;
         IEnumerable<string> tabelas = ids.Count >= 2 && Apelidos.TryGetValue(ids[^2].Value, out var tb) ? new[] { tb } : Apelidos.Values.Distinct();
         foreach (var t in tabelas)
-            if (ex.Colunas(t).TryGetValue(col, out var tipo)) return Tipos.TipoMaria(tipo);
-        return '?';
+            if (ex.Colunas(t).TryGetValue(col, out var tipo)) return tipo;
+        return "";
     }
 
     public override void Visit(ConvertCall c) => Regra(c, () => Converter(c.DataType, T(c.Parameter), c.Style, Tipos.De(c.Parameter, this)));
