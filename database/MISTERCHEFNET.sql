@@ -2758,6 +2758,8 @@ GO
 CREATE TABLE [Estoque] (
 [Desabilitar Acréscimo em Itens Delivery] bit NULL DEFAULT 0,
 [Subgrupo] varchar(100) NULL,
+[Background LC] int NULL,
+[Foreground LC] int NULL,
 [Loja] int NOT NULL,
 [Não exibir no cardápio] bit NULL DEFAULT 0,
 [Produto Composto] bit NULL DEFAULT 0,
@@ -2837,7 +2839,6 @@ CREATE TABLE [Estoque] (
 [Valor Compra] decimal(18,4) NULL,
 [Prazo Entrega] varchar(100) NULL,
 [Condição Pagamento] varchar(100) NULL,
-[Quantidade] decimal(18,4) NULL,
 [Transferência] varchar(100) NULL,
 [Botao Touch Cor 1] varchar(100) NULL,
 [Botao Touch Cor 2] varchar(100) NULL,
@@ -6600,7 +6601,7 @@ CREATE PROCEDURE [Caixa_XML_Enviado_Insert]
 @Weekly bit = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Caixa XML Enviado] ([Weekly], [Loja]) VALUES (@Weekly, @Loja)
+INSERT INTO [Caixa XML Enviado] ([Data], [Weekly], [Loja]) VALUES (@Envio, @Weekly, @Loja)
 GO
 CREATE PROCEDURE [CaixasemUso_Select]
 AS
@@ -11531,11 +11532,14 @@ SELECT * FROM [Modo Preparo]
 GO
 CREATE PROCEDURE [Monitor_Numero_ID]
 AS
-SELECT * FROM [Monitor]
+-- the next order number the KDS bridge (064) gives an order
+SELECT ISNULL(MAX([Contador Finalização]), 0) + 1 AS [Nº ID] FROM [Monitor]
 GO
 CREATE PROCEDURE [Monitor_Numero_ID_GuidVenda]
+@GuidVendaGravar varchar(50) = NULL
 AS
-SELECT * FROM [Monitor]
+-- the number an order (sale) already took on the KDS, if any
+SELECT MAX([Contador Finalização]) AS [Contador Finalização] FROM [Monitor] WHERE [GuidVendaGravar] = @GuidVendaGravar
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Carrega_Grade]
 AS
