@@ -92,3 +92,12 @@ VALUES (@payment_id, @pedido, @pay_key, @currency_code, @transaction_id, @acquir
 @sitefresponsecode, @sitefusn, @tid, @transactionstatus, @ValorTotal, @ValorSubtotal, @ValorServico, @ValorDesconto,
 @ValorAcrescimo, @ValorDiferencaConsumacao, @NsuGecf, @Sender, @Receiver)
 GO
+-- 050's Mega export: each store's Mega client, branch and cost centre (joined to [Lojas] by
+-- [codigo_loja]); the payment types' Mega codes are [mega_b]'s.
+CREATE TABLE [mega_a] (
+[codigo_loja] int NULL,
+[codigo_cliente] varchar(50) NULL,
+[codigo_filial] varchar(50) NULL,
+[centro_custo] varchar(50) NULL
+)
+GO

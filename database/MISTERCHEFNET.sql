@@ -1082,6 +1082,7 @@ CREATE TABLE [Conciliação de Caixa] (
 [Controle] int IDENTITY(1,1) NOT NULL,
 [Tipo Pagamento] varchar(100) NULL,
 [Valor Apurado Original] decimal(18,4) NULL,
+[Data Vencimento] datetime NULL,
 CONSTRAINT [PK_Conciliação de Caixa] PRIMARY KEY ([Controle])
 )
 GO
@@ -3959,7 +3960,12 @@ CREATE TABLE [MATERIAL] (
 )
 GO
 CREATE TABLE [mega_b] (
-[Loja] int NULL
+[Loja] int NULL,
+[extenso] varchar(100) NULL,
+[formadepagamento] varchar(100) NULL,
+[codtipodedocumento] int NULL,
+[codconddepagamento] int NULL,
+[classe] varchar(50) NULL
 )
 GO
 CREATE TABLE [Mesas Agrupadas] (
@@ -5082,6 +5088,7 @@ CREATE TABLE [Produto] (
 [Produto Local] varchar(100) NULL,
 [Nº Cupom] int NULL,
 [Data Caixa] datetime NULL,
+[Data Operação] datetime NULL,
 [Loja] int NULL,
 [Composição] bit NULL DEFAULT 0,
 [Quantidade] decimal(18,4) NULL,
