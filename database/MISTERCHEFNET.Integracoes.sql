@@ -101,3 +101,15 @@ CREATE TABLE [mega_a] (
 [centro_custo] varchar(50) NULL
 )
 GO
+-- 052 Live: a capture cycle marks itself running in [Live Status] (with the time it began) and
+-- clears the mark when it ends; the register closing waits while the mark is recent.
+CREATE PROCEDURE [dbo].[Table_Live_Status]
+@Exportando bit,
+@Data_Hora datetime = NULL
+
+AS
+
+DELETE FROM [Live Status]
+IF @Exportando = 1
+INSERT INTO [Live Status] ([Exportando], [Data/Hora]) VALUES (1, @Data_Hora)
+GO

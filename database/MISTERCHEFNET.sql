@@ -13627,7 +13627,7 @@ GO
 CREATE PROCEDURE [Table_Live_Select]
 @Function varchar(255) = NULL
 AS
-SELECT * FROM [Table Live]
+SELECT [Numero Cupom] AS [Nº Cupom], [Nome Computador], [Cancelado], [Day Caixa] AS [Data Caixa], [Numero Caixa] AS [Nº Caixa], [Numero Loja] AS [Nº Loja], [Cupom Reenvio] AS [Reenvio] FROM [Table Live]
 GO
 CREATE PROCEDURE [Table_Live_Update]
 @Numero_Cupom int = NULL,
