@@ -1082,6 +1082,7 @@ CREATE TABLE [Conciliação de Caixa] (
 [Controle] int IDENTITY(1,1) NOT NULL,
 [Tipo Pagamento] varchar(100) NULL,
 [Valor Apurado Original] decimal(18,4) NULL,
+[Data Vencimento] datetime NULL,
 CONSTRAINT [PK_Conciliação de Caixa] PRIMARY KEY ([Controle])
 )
 GO
@@ -3962,7 +3963,12 @@ CREATE TABLE [MATERIAL] (
 )
 GO
 CREATE TABLE [mega_b] (
-[Loja] int NULL
+[Loja] int NULL,
+[extenso] varchar(100) NULL,
+[formadepagamento] varchar(100) NULL,
+[codtipodedocumento] int NULL,
+[codconddepagamento] int NULL,
+[classe] varchar(50) NULL
 )
 GO
 CREATE TABLE [Mesas Agrupadas] (
@@ -5086,6 +5092,7 @@ CREATE TABLE [Produto] (
 [Produto Local] varchar(100) NULL,
 [Nº Cupom] int NULL,
 [Data Caixa] datetime NULL,
+[Data Operação] datetime NULL,
 [Loja] int NULL,
 [Composição] bit NULL DEFAULT 0,
 [Quantidade] decimal(18,4) NULL,
@@ -13637,7 +13644,7 @@ GO
 CREATE PROCEDURE [Table_Live_Select]
 @Function varchar(255) = NULL
 AS
-SELECT * FROM [Table Live]
+SELECT [Numero Cupom] AS [Nº Cupom], [Nome Computador], [Cancelado], [Day Caixa] AS [Data Caixa], [Numero Caixa] AS [Nº Caixa], [Numero Loja] AS [Nº Loja], [Cupom Reenvio] AS [Reenvio] FROM [Table Live]
 GO
 CREATE PROCEDURE [Table_Live_Update]
 @Numero_Cupom int = NULL,
