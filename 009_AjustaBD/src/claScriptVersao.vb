@@ -284,6 +284,8 @@ Public Class claScriptVersao
         Catch ex As Exception
             m_ComCLS.cErro.GravaLogErro(ex, Me, "", True)
         Finally
+            ' a step that failed leaves the log open, and Main writes its last line to the same file
+            arqStream.Close()
             'Reseta a recovery do banco de dados
             m_cConexao = New claConnection(Config.ConexaoDadosLocal)
             m_cConexao.ExecutaComando(String.Format("DesfazAlterarRecovery {0}", Config.BancoDadosLocal))
