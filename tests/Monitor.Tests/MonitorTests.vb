@@ -155,4 +155,22 @@ Public Class MonitorTests
         End Try
     End Sub
 
+    ' J-064-4: the operator's password: a wrong one is refused, the right one lets the operator in
+    <Fact>
+    Public Sub SenhaDoOperadorConfere()
+        Dim anterior = Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 1").Rows(0)(0)
+        Try
+            Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & (New ClasseSegurancaInterna).CriptografaSelleRio("4321", True) & "' WHERE [Código Funcionário] = 1")
+            Dim acesso = GetType(Global.Monitor.FRM_Monitor).Assembly.GetType("Monitor.Modulo").GetMethod("acesso")
+            Dim aceito As Boolean = True
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() aceito = CBool(acesso.Invoke(Nothing, {"EXPORTAR PRODUTOS KDS", "1", "1234", False, "", "Visualizar", 0})))
+            Assert.False(aceito)
+            Assert.Contains(mensagens, Function(m) m.Contains("Acesso negado"))
+            mensagens = Ambiente.FechandoMensagens(Sub() aceito = CBool(acesso.Invoke(Nothing, {"EXPORTAR PRODUTOS KDS", "1", "4321", False, "", "Visualizar", 0})))
+            Assert.True(aceito, String.Join(" / ", mensagens))
+        Finally
+            Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = " & If(IsDBNull(anterior), "NULL", "'" & CStr(anterior).Replace("'", "''") & "'") & " WHERE [Código Funcionário] = 1")
+        End Try
+    End Sub
+
 End Class
