@@ -186,4 +186,22 @@ Public Class RelatoriosTests
         Assert.Equal("Loja 9902", subtitulo)
     End Sub
 
+    ' J-045-4: the operator's password: a wrong one is refused, the right one lets the operator in
+    <Fact>
+    Public Sub SenhaDoOperadorConfere()
+        Dim anterior = Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 1").Rows(0)(0)
+        Try
+            Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & (New ClasseSegurancaInterna).CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
+            Dim abertura = Assembly045.GetType("GeradorDeRelatorios.Modulo").GetMethod("sistemaAbertura")
+            Dim aceito As Boolean = True
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() aceito = CBool(abertura.Invoke(Nothing, {"VISUALIZA RELATORIOS GERADOS", "1", "1234", False, "", "Visualizar"})))
+            Assert.False(aceito)
+            Assert.Contains(mensagens, Function(m) m.Contains("Acesso negado"))
+            mensagens = Ambiente.FechandoMensagens(Sub() aceito = CBool(abertura.Invoke(Nothing, {"VISUALIZA RELATORIOS GERADOS", "1", "4321", False, "", "Visualizar"})))
+            Assert.True(aceito, String.Join(" / ", mensagens))
+        Finally
+            Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = " & If(IsDBNull(anterior), "NULL", "'" & CStr(anterior).Replace("'", "''") & "'") & " WHERE [Código Funcionário] = 1")
+        End Try
+    End Sub
+
 End Class
