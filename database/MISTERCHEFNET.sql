@@ -1,6 +1,7 @@
 CREATE TABLE [Abertura Caixa] (
 [Data/Hora Abertura] datetime NULL,
 [Troco] decimal(18,4) NULL,
+[Saldo Abertura] decimal(18,4) NULL,
 [Operador Abertura] varchar(100) NULL,
 [Período Abertura] varchar(100) NULL,
 [Nº Caixa] int NULL,
@@ -3050,6 +3051,11 @@ CREATE TABLE [Fechamento de Caixa] (
 [Data/Hora Fechamento] datetime NULL,
 [Operador Abertura] varchar(100) NULL,
 [Troco] decimal(18,4) NULL,
+[Saldo Abertura] decimal(18,4) NULL,
+[Saldo Fechamento] decimal(18,4) NULL,
+[Contagem] varchar(100) NULL,
+[Acumulador Cortesia] decimal(18,4) NULL,
+[Acumulador Pendura] decimal(18,4) NULL,
 [Valor Total] decimal(18,4) NULL,
 [Operador Fechamento] varchar(100) NULL,
 [Data Movimento] datetime NULL,
@@ -5617,8 +5623,22 @@ CREATE TABLE [RetornosSAT] (
 )
 GO
 CREATE TABLE [Sangrias Local] (
-[Tipo Pagamento] int NULL,
+[Data Operação] datetime NULL,
+[Valor] decimal(18,4) NULL,
+[Tipo Pagamento] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Operador] varchar(100) NULL,
+[Período] varchar(100) NULL,
 [Código Loja] int NULL,
+[Nº Caixa] int NULL,
+[Data Caixa] datetime NULL,
+[Gravar em Moviment] bit NULL DEFAULT 0,
+[COO] int NULL,
+[Forma Venda] varchar(100) NULL,
+[Data ECF] datetime NULL,
+[Número ECF] varchar(100) NULL,
+[Série ECF] varchar(100) NULL,
+[Explique] varchar(255) NULL,
 [Marcar] bit NULL DEFAULT 0
 )
 GO
@@ -6273,12 +6293,17 @@ CREATE PROCEDURE [Abertura_Caixa_Inserir]
 @Nº_Caixa int = NULL,
 @NomePC varchar(255) = NULL
 AS
-INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa], [Nome Caixa]) VALUES (@Abertura, @Troco, @Operador, @Periodo, @Nº_Caixa, @NomePC)
+-- @Saldo: the till's balance when it opens (the last closing's balance the screen shows)
+INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Saldo Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa], [Nome Caixa]) VALUES (@Abertura, @Saldo, @Troco, @Operador, @Periodo, @Nº_Caixa, @NomePC)
 GO
 CREATE PROCEDURE [Abertura_Caixa_Seleciona_Saldo]
-@CaixaNumero decimal(18,4) = NULL
+@CaixaNumero int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Abertura Caixa]
+-- the balance the till's last closing left; none closed yet: no row (the screen shows 0)
+SELECT TOP 1 [Saldo Fechamento] FROM [Fechamento de Caixa]
+WHERE [Nº Caixa] = @CaixaNumero AND (@Loja IS NULL OR [Loja] = @Loja) AND [Data/Hora Fechamento] IS NOT NULL
+ORDER BY [Data/Hora Fechamento] DESC, [Contador] DESC
 GO
 CREATE PROCEDURE [Adicional_Insert]
 @Código_Produto float = NULL,
@@ -9774,9 +9799,11 @@ GO
 CREATE PROCEDURE [Fechamento_Caixa_Finalizar]
 @Nº_Caixa int = NULL,
 @Data_Hora_Abertura datetime = NULL,
-@Fechamento decimal(18,4) = NULL
+@Fechamento int = NULL
 AS
-SELECT * FROM [Fechamento de Caixa] WHERE (@Nº_Caixa IS NULL OR [Nº Caixa] = @Nº_Caixa)
+-- the till's closing of this opening (number @Fechamento) is finished
+UPDATE [Fechamento de Caixa] SET [Finalizado] = 1
+WHERE [Nº Caixa] = @Nº_Caixa AND [Data/Hora Abertura] = @Data_Hora_Abertura AND (@Fechamento IS NULL OR [Contador] = @Fechamento)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir]
 @Caixa varchar(255) = NULL,
@@ -9788,24 +9815,28 @@ CREATE PROCEDURE [Fechamento_Caixa_Inserir]
 @Fechamento datetime = NULL,
 @Operador_Fechamento varchar(255) = NULL,
 @SaldoFechamento decimal(18,4) = NULL,
-@Contador int = NULL,
+@Contador varchar(255) = NULL,
 @vlrTotal decimal(18,4) = NULL,
-@p12 varchar(255) = NULL,
-@p13 varchar(255) = NULL,
+@AcumuladorCortesia decimal(18,4) = NULL,
+@AcumuladorPendura decimal(18,4) = NULL,
 @Loja int = NULL,
 @Movimento datetime = NULL,
 @Importado bit = NULL,
 @Finalizado bit = NULL
 AS
-INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Valor Total], [Loja], [Data Movimento], [Importado], [Finalizado]) VALUES (@Caixa, @Abertura, @Operador_Abertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @vlrTotal, @Loja, @Movimento, @Importado, @Finalizado)
+-- @Contador: the count of the till's money the operator typed at the closing
+INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Saldo Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Saldo Fechamento], [Contagem], [Valor Total], [Acumulador Cortesia], [Acumulador Pendura], [Loja], [Data Movimento], [Importado], [Finalizado])
+VALUES (@Caixa, @Abertura, @Operador_Abertura, @SaldoAbertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @SaldoFechamento, @Contador, @vlrTotal, @AcumuladorCortesia, @AcumuladorPendura, @Loja, @Movimento, @Importado, @Finalizado)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir_Abertura]
 @Fechamento datetime = NULL,
 @Operador_Fechamento varchar(255) = NULL,
-@NFechamento decimal(18,4) = NULL,
+@NFechamento int = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Fechamento de Caixa] ([Operador Fechamento], [Loja]) VALUES (@Operador_Fechamento, @Loja)
+-- the closing is written into the store's opening that is still open
+UPDATE [Abertura Caixa] SET [Data/Hora Fechamento] = @Fechamento, [Operador Fechamento] = @Operador_Fechamento, [Nº Fechamento] = @NFechamento
+WHERE [Data/Hora Fechamento] IS NULL AND (@Loja IS NULL OR [Loja] = @Loja OR [Loja] IS NULL)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Limpa_Locais]
 AS
@@ -13468,22 +13499,23 @@ GO
 CREATE PROCEDURE [Sangrias_Local_Insert]
 @OperacaoData datetime = NULL,
 @Valor decimal(18,4) = NULL,
-@Tipo_Pagamento int = NULL,
-@Cupom decimal(18,4) = NULL,
+@Tipo_Pagamento varchar(100) = NULL,
+@Cupom int = NULL,
 @Operador varchar(255) = NULL,
-@Periodo decimal(18,4) = NULL,
+@Periodo varchar(100) = NULL,
 @Código_Loja int = NULL,
-@Caixa decimal(18,4) = NULL,
+@Caixa int = NULL,
 @diaCaixa datetime = NULL,
 @GravarMoviment bit = NULL,
-@COO decimal(18,4) = NULL,
+@COO int = NULL,
 @FrmVenda varchar(255) = NULL,
 @DiaECF datetime = NULL,
 @NumeroECF varchar(255) = NULL,
 @SerieECF varchar(255) = NULL,
 @Explique varchar(255) = NULL
 AS
-INSERT INTO [Sangrias Local] ([Tipo Pagamento], [Código Loja]) VALUES (@Tipo_Pagamento, @Código_Loja)
+INSERT INTO [Sangrias Local] ([Data Operação], [Valor], [Tipo Pagamento], [Nº Cupom], [Operador], [Período], [Código Loja], [Nº Caixa], [Data Caixa], [Gravar em Moviment], [COO], [Forma Venda], [Data ECF], [Número ECF], [Série ECF], [Explique])
+VALUES (@OperacaoData, @Valor, @Tipo_Pagamento, @Cupom, @Operador, @Periodo, @Código_Loja, @Caixa, @diaCaixa, @GravarMoviment, @COO, @FrmVenda, @DiaECF, @NumeroECF, @SerieECF, @Explique)
 GO
 CREATE PROCEDURE [Selecao_Vendas_Verifica_Caixa_Finalizado]
 AS

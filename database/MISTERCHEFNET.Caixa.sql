@@ -1,0 +1,24 @@
+CREATE PROCEDURE [Sangria_Verifica_Saldo]
+AS
+-- the cash in this till: the open opening's change, plus the cash it received, less its cash withdrawals
+DECLARE @Troco decimal(18,4)
+DECLARE @Recebido decimal(18,4)
+DECLARE @Retirado decimal(18,4)
+SELECT @Troco = ISNULL(SUM([Troco]), 0) FROM [Abertura Caixa] WHERE [Data/Hora Fechamento] IS NULL
+SELECT @Recebido = ISNULL(SUM([valor total]), 0) FROM [Caixa Local] WHERE [tipo pagamento] = 'DINHEIRO' AND ISNULL([sangria], 0) = 0
+SELECT @Retirado = ISNULL(SUM([Valor]), 0) FROM [Sangrias Local] WHERE [Tipo Pagamento] = 'DINHEIRO'
+SELECT @Troco + @Recebido - @Retirado AS [Saldo Caixa]
+GO
+CREATE PROCEDURE [Retirada_Verifica_Saldo]
+@TipoPagamento varchar(100) = NULL,
+@CaixaNumero int = NULL
+AS
+-- what the till holds in one form of payment: received less withdrawn (cash adds the opening's change)
+DECLARE @Troco decimal(18,4)
+DECLARE @Recebido decimal(18,4)
+DECLARE @Retirado decimal(18,4)
+SELECT @Troco = ISNULL(SUM([Troco]), 0) FROM [Abertura Caixa] WHERE [Data/Hora Fechamento] IS NULL AND [Nº Caixa] = @CaixaNumero AND @TipoPagamento = 'DINHEIRO'
+SELECT @Recebido = ISNULL(SUM([valor total]), 0) FROM [Caixa Local] WHERE [tipo pagamento] = @TipoPagamento AND ISNULL([sangria], 0) = 0 AND (ISNULL([nº caixa], '') = '' OR [nº caixa] = CAST(@CaixaNumero AS varchar(100)))
+SELECT @Retirado = ISNULL(SUM([Valor]), 0) FROM [Sangrias Local] WHERE [Tipo Pagamento] = @TipoPagamento AND (@CaixaNumero IS NULL OR [Nº Caixa] = @CaixaNumero)
+SELECT @Troco + @Recebido - @Retirado AS [Saldo Caixa]
+GO
