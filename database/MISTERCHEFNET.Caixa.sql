@@ -22,3 +22,11 @@ SELECT @Recebido = ISNULL(SUM([valor total]), 0) FROM [Caixa Local] WHERE [tipo 
 SELECT @Retirado = ISNULL(SUM([Valor]), 0) FROM [Sangrias Local] WHERE [Tipo Pagamento] = @TipoPagamento AND (@CaixaNumero IS NULL OR [Nº Caixa] = @CaixaNumero)
 SELECT @Troco + @Recebido - @Retirado AS [Saldo Caixa]
 GO
+CREATE PROCEDURE [Livro_Caixa_Update_Controle]
+@Controle int = NULL,
+@CodigoConta int = NULL,
+@Loja int = NULL
+AS
+-- makes room at @Controle for an entry dated before the later ones: they move one place on
+UPDATE [Livro Caixa] SET [Controle] = [Controle] + 1 WHERE [Controle] >= @Controle AND [Código Conta] = @CodigoConta AND [Loja] = @Loja
+GO

@@ -3611,23 +3611,23 @@ CREATE TABLE [Live Status] (
 GO
 CREATE TABLE [Livro Caixa] (
 [Entrada] decimal(18,4) NULL,
-[Saida] bit NULL DEFAULT 0,
+[Saida] decimal(18,4) NULL DEFAULT 0,
 [Código Conta] int NULL,
 [Loja] int NULL,
 [Deletado] bit NULL DEFAULT 0,
 [Data Lançamento] datetime NULL,
-[Controle] int IDENTITY(1,1) NOT NULL,
+[Controle] int NOT NULL,
 [GUID] varchar(50) NULL,
 [N Controle] int NULL,
 [N Controle Recebimento] int NULL,
 [Compensado] bit NULL DEFAULT 0,
 [Cheque] varchar(100) NULL,
 [Fornecedor] varchar(100) NULL,
-[Número Documento] int NULL,
+[Número Documento] varchar(100) NULL,
 [Histórico1] varchar(255) NULL,
 [Saldo] decimal(18,4) NULL,
 [Automático] varchar(100) NULL,
-[Código Barras] float NULL,
+[Código Barras] varchar(100) NULL,
 [Data Emissao Novo] datetime NULL,
 [Data Emissão] datetime NULL,
 [Histórico2] varchar(255) NULL,
@@ -3636,7 +3636,17 @@ CREATE TABLE [Livro Caixa] (
 [Plano de Contas2] varchar(100) NULL,
 [Transfere] varchar(100) NULL,
 [Valor Original] decimal(18,4) NULL,
-CONSTRAINT [PK_Livro Caixa] PRIMARY KEY ([Controle])
+[Banco] varchar(100) NULL,
+[Extorno] bit NULL DEFAULT 0,
+[Operador] varchar(100) NULL,
+[NumeroDocumento] varchar(100) NULL,
+[Código Contábil] decimal(18,4) NULL,
+[Descrição Contábil] varchar(255) NULL,
+[Múltiplo] bit NULL DEFAULT 0,
+[Data Atualização] datetime NULL,
+[Operador Exclusão] varchar(100) NULL,
+[Data Exclusão] datetime NULL,
+[Motivo Exclusão] varchar(255) NULL
 )
 GO
 CREATE TABLE [Livros Fiscais] (
@@ -10885,27 +10895,30 @@ AS
 SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto] FROM [Motivos Pontos Franquia] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código Motivo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome Motivo] LIKE '%' + @Filtro + '%') ORDER BY [Código Motivo]
 GO
 CREATE PROCEDURE [Livro_Caixa_Carrega_Grade]
-@NomeConta decimal(18,4) = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the account's entries in the store, each with the balance after it
+SELECT [Controle], [Compensado], [Data Lançamento], [Data Emissão], [Entrada], [Saida], (ISNULL([Saldo], 0) + ISNULL([Entrada], 0) - ISNULL([Saida], 0)) AS [Saldo], [Plano de Contas], [Plano de Contas2], [Histórico1], [Cheque]
+FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+ORDER BY [Data Lançamento], [Controle]
 GO
 CREATE PROCEDURE [Livro_Caixa_Compensar]
-@Controle varchar(255) = NULL,
+@Controle int = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL,
 @Compensar bit = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Controle IS NULL OR [Controle] = @Controle) AND (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+UPDATE [Livro Caixa] SET [Compensado] = @Compensar WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Livro_Caixa_Data_Maxima]
 @Código_Conta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT MAX([Data Lançamento]) AS [Data Lançamento] FROM [Livro Caixa] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Livro_Caixa_Deleta_Registro]
-@Controle varchar(255) = NULL,
+@Controle int = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL,
 @Deletado bit = NULL,
@@ -10913,43 +10926,58 @@ CREATE PROCEDURE [Livro_Caixa_Deleta_Registro]
 @DataDel datetime = NULL,
 @MotivoDel varchar(255) = NULL
 AS
-DELETE FROM [Livro Caixa] WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [Deletado] = @Deletado
+-- the entry stays, marked deleted with who deleted it, when and why (the balances read [Deletado] = 0)
+UPDATE [Livro Caixa] SET [Deletado] = @Deletado, [Operador Exclusão] = @OperadorDel, [Data Exclusão] = @DataDel, [Motivo Exclusão] = @MotivoDel
+WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Data]
 @Pesquisa varchar(255) = NULL,
-@VData datetime = NULL,
-@VData2 datetime = NULL,
-@NomeConta decimal(18,4) = NULL,
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Emissão] BETWEEN @VData AND @VData2
+-- @Pesquisa: 'Data Lançamento' or 'Data Emissão', the date the period applies to
+SELECT [Controle], [Compensado], [Data Lançamento], [Data Emissão], [Entrada], [Saida], (ISNULL([Saldo], 0) + ISNULL([Entrada], 0) - ISNULL([Saida], 0)) AS [Saldo], [Plano de Contas], [Plano de Contas2], [Histórico1], [Cheque]
+FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+AND ((@Pesquisa = 'Data Emissão' AND [Data Emissão] BETWEEN @DataInicio AND @DataFim) OR (@Pesquisa <> 'Data Emissão' AND [Data Lançamento] BETWEEN @DataInicio AND @DataFim))
+ORDER BY [Data Lançamento], [Controle]
 GO
 CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Numero]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
-@NomeConta decimal(18,4) = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Pesquisa: 'Nº Controle', 'Valor Entrada' or 'Valor Saída', the column @BuscaRapida is sought in
+SELECT [Controle], [Compensado], [Data Lançamento], [Data Emissão], [Entrada], [Saida], (ISNULL([Saldo], 0) + ISNULL([Entrada], 0) - ISNULL([Saida], 0)) AS [Saldo], [Plano de Contas], [Plano de Contas2], [Histórico1], [Cheque]
+FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+AND ((@Pesquisa = 'Valor Entrada' AND [Entrada] = @BuscaRapida) OR (@Pesquisa = 'Valor Saída' AND [Saida] = @BuscaRapida) OR (@Pesquisa NOT IN ('Valor Entrada', 'Valor Saída') AND [Controle] = @BuscaRapida))
+ORDER BY [Data Lançamento], [Controle]
 GO
 CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
-@NomeConta decimal(18,4) = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Pesquisa: 'Plano de Contas 1', 'Plano de Contas 2' or 'Histórico'; @BuscaRapida: a LIKE pattern
+SELECT [Controle], [Compensado], [Data Lançamento], [Data Emissão], [Entrada], [Saida], (ISNULL([Saldo], 0) + ISNULL([Entrada], 0) - ISNULL([Saida], 0)) AS [Saldo], [Plano de Contas], [Plano de Contas2], [Histórico1], [Cheque]
+FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+AND ((@Pesquisa = 'Plano de Contas 1' AND [Plano de Contas] LIKE @BuscaRapida) OR (@Pesquisa = 'Plano de Contas 2' AND [Plano de Contas2] LIKE @BuscaRapida)
+OR (@Pesquisa NOT IN ('Plano de Contas 1', 'Plano de Contas 2') AND ([Histórico1] LIKE @BuscaRapida OR [Histórico2] LIKE @BuscaRapida OR [Histórico3] LIKE @BuscaRapida)))
+ORDER BY [Data Lançamento], [Controle]
 GO
 CREATE PROCEDURE [Livro_Caixa_Inserir]
-@Controle varchar(255) = NULL,
-@Lancamento varchar(255) = NULL,
+@Controle int = NULL,
+@Lancamento datetime = NULL,
 @Emissao datetime = NULL,
 @Entrada decimal(18,4) = NULL,
-@Saida bit = NULL,
+@Saida decimal(18,4) = NULL,
 @Saldo decimal(18,4) = NULL,
-@p7 varchar(255) = NULL,
+@Banco varchar(255) = NULL,
 @Cheque varchar(255) = NULL,
-@Número_Documento int = NULL,
+@Documento varchar(255) = NULL,
 @Extorno bit = NULL,
 @Operador varchar(255) = NULL,
 @Código_Conta int = NULL,
@@ -10962,67 +10990,82 @@ CREATE PROCEDURE [Livro_Caixa_Inserir]
 @Loja int = NULL,
 @PlanoContas1 varchar(255) = NULL,
 @Plano_de_Contas2 varchar(255) = NULL,
-@Código_Barras float = NULL,
+@Código_Barras varchar(255) = NULL,
 @Compensado bit = NULL,
 @Valor_Original decimal(18,4) = NULL,
 @Fornecedor varchar(255) = NULL,
 @Transfere varchar(255) = NULL,
-@Controle2 decimal(18,4) = NULL,
+@N_Controle int = NULL,
 @N_Controle_Recebimento int = NULL,
 @Automático varchar(255) = NULL,
 @Multiplo bit = NULL,
 @NGuid varchar(255) = NULL,
-@p32 datetime = NULL,
+@DataAtualizacao datetime = NULL,
 @Data_Emissao_Novo datetime = NULL
 AS
-INSERT INTO [Livro Caixa] ([Entrada], [Saida], [Saldo], [Cheque], [Número Documento], [Código Conta], [Histórico1], [Histórico2], [Histórico3], [Loja], [Plano de Contas2], [Código Barras], [Compensado], [Valor Original], [Fornecedor], [Transfere], [N Controle Recebimento], [Automático], [Data Emissao Novo]) VALUES (@Entrada, @Saida, @Saldo, @Cheque, @Número_Documento, @Código_Conta, @Histórico1, @Histórico2, @Histórico3, @Loja, @Plano_de_Contas2, @Código_Barras, @Compensado, @Valor_Original, @Fornecedor, @Transfere, @N_Controle_Recebimento, @Automático, @Data_Emissao_Novo)
+-- @Controle: the place of an entry put before later ones (Livro_Caixa_Update_Controle made room); none: after the account's last
+IF @Controle IS NULL OR @Controle = 0
+SELECT @Controle = ISNULL(MAX([Controle]), 0) + 1 FROM [Livro Caixa] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja
+INSERT INTO [Livro Caixa] ([Controle], [Data Lançamento], [Data Emissão], [Entrada], [Saida], [Saldo], [Banco], [Cheque], [Número Documento], [Extorno], [Operador], [Código Conta], [Histórico1], [Histórico2], [Histórico3], [NumeroDocumento], [Código Contábil], [Descrição Contábil], [Loja], [Plano de Contas], [Plano de Contas2], [Código Barras], [Compensado], [Valor Original], [Fornecedor], [Transfere], [N Controle], [N Controle Recebimento], [Automático], [Múltiplo], [GUID], [Data Atualização], [Data Emissao Novo], [Deletado])
+VALUES (@Controle, @Lancamento, @Emissao, @Entrada, @Saida, @Saldo, @Banco, @Cheque, @Documento, @Extorno, @Operador, @Código_Conta, @Histórico1, @Histórico2, @Histórico3, @NumeroDocumento, @CodigoContabil, @DescricaoContabil, @Loja, @PlanoContas1, @Plano_de_Contas2, @Código_Barras, @Compensado, @Valor_Original, @Fornecedor, @Transfere, @N_Controle, @N_Controle_Recebimento, @Automático, @Multiplo, @NGuid, @DataAtualizacao, @Data_Emissao_Novo, 0)
 GO
 CREATE PROCEDURE [Livro_Caixa_Recalcula_Saldo]
-@Retorno1 datetime = NULL,
+@DataLancamento datetime = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL,
 @ValorDiferenca decimal(18,4) = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the entries after the one changed carry the difference in their balance
+UPDATE [Livro Caixa] SET [Saldo] = ISNULL([Saldo], 0) + @ValorDiferenca
+WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [Data Lançamento] > @DataLancamento AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Lojas]
 AS
-SELECT * FROM [Livro Caixa]
+SELECT [NOME LOJA] AS [Nome Loja], [Código Loja] FROM [Lojas] ORDER BY [Código Loja]
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Registro]
-@Controle varchar(255) = NULL,
+@Controle int = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Controle IS NULL OR [Controle] = @Controle) AND (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Livro Caixa] WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Registro_Maximo]
-@NomeConta decimal(18,4) = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT TOP 1 * FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 ORDER BY [Controle] DESC
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Saldo]
 @Código_Conta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT ISNULL(SUM(ISNULL([Entrada], 0) - ISNULL([Saida], 0)), 0) AS [Saldo Atual] FROM [Livro Caixa] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Saldo_Limite_Entrada_Saida]
-@NomeConta decimal(18,4) = NULL
+@CodigoConta int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa]
+-- the balance of every entry, the account's limit, and the entries not yet cleared (compensated)
+DECLARE @Saldo decimal(18,4)
+DECLARE @Limite decimal(18,4)
+DECLARE @Entradas decimal(18,4)
+DECLARE @Saidas decimal(18,4)
+SELECT @Saldo = ISNULL(SUM(ISNULL([Entrada], 0) - ISNULL([Saida], 0)), 0) FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+SELECT @Entradas = ISNULL(SUM(ISNULL([Entrada], 0)), 0), @Saidas = ISNULL(SUM(ISNULL([Saida], 0)), 0) FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 AND ISNULL([Compensado], 0) = 0
+SELECT @Limite = ISNULL(MAX([Limite]), 0) FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND ([Loja] = @Loja OR [Loja] IS NULL)
+SELECT @Saldo AS [Saldo Atual], @Limite AS [Limite], @Entradas AS [Entradas Abertas], @Saidas AS [Saidas Abertas], @Saldo + @Limite AS [Saldo]
 GO
 CREATE PROCEDURE [Livro_Caixa_Update]
-@Controle varchar(255) = NULL,
+@Controle int = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL,
 @Data_Emissão datetime = NULL,
 @Entrada decimal(18,4) = NULL,
-@Saida bit = NULL,
-@p7 varchar(255) = NULL,
+@Saida decimal(18,4) = NULL,
+@Banco varchar(255) = NULL,
 @Cheque varchar(255) = NULL,
-@Número_Documento int = NULL,
+@Documento varchar(255) = NULL,
 @Extorno bit = NULL,
 @Operador varchar(255) = NULL,
 @Histórico1 varchar(255) = NULL,
@@ -11033,28 +11076,33 @@ CREATE PROCEDURE [Livro_Caixa_Update]
 @DescricaoContabil varchar(255) = NULL,
 @PlanoContas1 varchar(255) = NULL,
 @Plano_de_Contas2 varchar(255) = NULL,
-@Código_Barras float = NULL,
+@Código_Barras varchar(255) = NULL,
 @Compensado bit = NULL,
 @Valor_Original decimal(18,4) = NULL,
 @Fornecedor varchar(255) = NULL,
-@p24 datetime = NULL,
+@DataAtualizacao datetime = NULL,
 @EmissaoNova datetime = NULL
 AS
-UPDATE [Livro Caixa] SET [Data Emissão] = @Data_Emissão, [Entrada] = @Entrada, [Saida] = @Saida, [Cheque] = @Cheque, [Histórico1] = @Histórico1, [Histórico2] = @Histórico2, [Histórico3] = @Histórico3, [Plano de Contas2] = @Plano_de_Contas2, [Compensado] = @Compensado, [Valor Original] = @Valor_Original, [Fornecedor] = @Fornecedor WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [Número Documento] = @Número_Documento AND [Código Barras] = @Código_Barras
+UPDATE [Livro Caixa] SET [Data Emissão] = @Data_Emissão, [Entrada] = @Entrada, [Saida] = @Saida, [Banco] = @Banco, [Cheque] = @Cheque, [Número Documento] = @Documento, [Extorno] = @Extorno, [Operador] = @Operador, [Histórico1] = @Histórico1, [Histórico2] = @Histórico2, [Histórico3] = @Histórico3, [NumeroDocumento] = @NumeroDocumento, [Código Contábil] = @CodigoContabil, [Descrição Contábil] = @DescricaoContabil, [Plano de Contas] = @PlanoContas1, [Plano de Contas2] = @Plano_de_Contas2, [Código Barras] = @Código_Barras, [Compensado] = @Compensado, [Valor Original] = @Valor_Original, [Fornecedor] = @Fornecedor, [Data Atualização] = @DataAtualizacao, [Data Emissao Novo] = @EmissaoNova
+WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Livro_Caixa_Verifica_Automatico]
-@Controle varchar(255) = NULL,
+@Controle int = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Controle IS NULL OR [Controle] = @Controle) AND (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Automático], [N Controle], [N Controle Recebimento], [Entrada], [Saida] FROM [Livro Caixa] WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Livro_Caixa_Verifica_Data_Superior]
 @Código_Conta int = NULL,
 @Loja int = NULL,
 @Atual datetime = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the first entry dated after @Atual (its place and the balance before it); none: Controle 0
+IF EXISTS (SELECT 1 FROM [Livro Caixa] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 AND [Data Lançamento] > @Atual)
+SELECT TOP 1 [Controle], [Saldo] FROM [Livro Caixa] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 AND [Data Lançamento] > @Atual ORDER BY [Data Lançamento], [Controle]
+ELSE
+SELECT 0 AS [Controle], 0 AS [Saldo]
 GO
 CREATE PROCEDURE [LivrosFiscais_Insert]
 @DiaMes datetime = NULL,
