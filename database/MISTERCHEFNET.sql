@@ -3355,8 +3355,23 @@ CREATE TABLE [G-ECF Configurações] (
 GO
 CREATE TABLE [G-ECF Dados] (
 [Nsu] decimal(18,4) NULL,
+[Valor] decimal(18,4) NULL,
+[Código Produto] float NULL,
+[Nome Produto] varchar(100) NULL,
+[Tributo] varchar(10) NULL,
+[Imposto] decimal(18,4) NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
 [Contador Inteiros] int NULL,
-[Código Produto] float NULL
+[1/3] bit NULL DEFAULT 0,
+[Cancelado] bit NULL DEFAULT 0,
+[Desconto] decimal(18,4) NULL,
+[TEF] bit NULL DEFAULT 0,
+[cpfSocioTorcedor] varchar(20) NULL,
+[descontoSocioTorcedor] decimal(18,4) NULL,
+[codProdutoPai] float NULL,
+[dataVenda] datetime NULL,
+[PrecoOriginal] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [G-ECF Pagamentos] (
@@ -3365,29 +3380,32 @@ CREATE TABLE [G-ECF Pagamentos] (
 [Cheque] decimal(18,4) NULL,
 [Cartao] decimal(18,4) NULL,
 [Ticket] decimal(18,4) NULL,
-[Contra Vale] varchar(100) NULL,
-[Assinada] varchar(100) NULL,
-[Cortesia] varchar(100) NULL,
+[Contra Vale] decimal(18,4) NULL,
+[Assinada] decimal(18,4) NULL,
+[Cortesia] decimal(18,4) NULL,
 [Acrescimo/Desconto] decimal(18,4) NULL,
-[Acrescimo] decimal(18,4) NULL,
+[Acrescimo] bit NULL DEFAULT 0,
 [CPF] varchar(20) NULL,
 [Tela] varchar(100) NULL,
+[Mesa] int NULL,
 [Texto Promocional] varchar(255) NULL,
 [Cliente] varchar(100) NULL,
 [Endereco] varchar(255) NULL,
-[Contra Vale Retorno] varchar(255) NULL,
+[Contra Vale Retorno] decimal(18,4) NULL,
 [Texto Gerencial] varchar(255) NULL,
 [Numero Inicio] int NULL,
 [Numero Fim] int NULL,
-[Por Serial] varchar(100) NULL,
-[Consumacao] bit NULL DEFAULT 0,
+[Por Serial] bit NULL DEFAULT 0,
+[Consumacao] decimal(18,4) NULL,
 [TaxaEntrega] decimal(18,4) NULL,
 [ValorTotalConta] decimal(18,4) NULL,
 [ValorSubTotalConta] decimal(18,4) NULL,
 [Cidade] varchar(100) NULL,
 [nomeSetorVenda] varchar(100) NULL,
 [GuidVenda] varchar(50) NULL,
-[TaxaServico] decimal(18,4) NULL
+[TaxaServico] decimal(18,4) NULL,
+[AcrescimoFracionado] decimal(18,4) NULL,
+[UsarPontosFidelidade] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [G-ECF Realizados] (
@@ -10509,44 +10527,66 @@ AS
 INSERT INTO [G-ECF Comandos] ([Nsu], [Funcao], [Data/Hora], [Servidor G-ECF], [Nº Cupom], [Conexao], [Finalizado], [TEF], [Contra Vale], [Conta], [Tipo TEF], [Vinculado], [Nome Gerencial], [RecebimentoIniciadoNaComanda], [GuidVenda], [TefPorDll]) VALUES (@Nsu, @NumeroCodigo, @DayHour, @Servidor, @Nº_Cupom, @Conn, @Finalizado, @TEF, @CV, @Conta, @TipoTEF, @Vinculado, @NomeGerencial, @recebimentoIniciadoNaComanda, @guidVendaGravar, @tefPorDll)
 GO
 CREATE PROCEDURE [GECF_Dados_Insert]
-@arzNSU decimal(18,4) = NULL,
-@vlrValor decimal(18,4) = NULL,
-@Codigo decimal(18,4) = NULL,
-@Código_Produto float = NULL,
+@Nsu int = NULL,
+@Valor decimal(18,4) = NULL,
+@CodigoProduto float = NULL,
+@NomeProduto varchar(255) = NULL,
 @Tributo varchar(255) = NULL,
 @Imposto decimal(18,4) = NULL,
 @Preco decimal(18,4) = NULL,
 @Quantidade decimal(18,4) = NULL,
-@Contador decimal(18,4) = NULL,
-@Um3 bit = NULL,
+@ContadorInteiros int = NULL,
+@UmTerco bit = NULL,
 @Cancelado bit = NULL,
 @Desconto decimal(18,4) = NULL,
 @TEF bit = NULL,
-@cpfSocioTorcedor decimal(18,4) = NULL,
+@cpfSocioTorcedor varchar(20) = NULL,
 @descontoSocioTorcedor decimal(18,4) = NULL,
-@codProdutoPai decimal(18,4) = NULL,
+@codProdutoPai float = NULL,
 @dataVenda datetime = NULL,
 @precoOriginal decimal(18,4) = NULL
 AS
-INSERT INTO [G-ECF Dados] ([Código Produto]) VALUES (@Código_Produto)
+-- one item of the sale queued (NSU) for the G-ECF manager to print
+INSERT INTO [G-ECF Dados] ([Nsu], [Valor], [Código Produto], [Nome Produto], [Tributo], [Imposto], [Preço], [Quantidade], [Contador Inteiros], [1/3], [Cancelado], [Desconto], [TEF], [cpfSocioTorcedor], [descontoSocioTorcedor], [codProdutoPai], [dataVenda], [PrecoOriginal])
+VALUES (@Nsu, @Valor, @CodigoProduto, @NomeProduto, @Tributo, @Imposto, @Preco, @Quantidade, @ContadorInteiros, @UmTerco, @Cancelado, @Desconto, @TEF, @cpfSocioTorcedor, @descontoSocioTorcedor, @codProdutoPai, @dataVenda, @precoOriginal)
 GO
 CREATE PROCEDURE [GECF_Pagamentos_Insert]
-@Nsu decimal(18,4) = NULL,
+@Nsu int = NULL,
 @vlrDinheiro decimal(18,4) = NULL,
 @vlrCheque decimal(18,4) = NULL,
 @vlrCartao decimal(18,4) = NULL,
 @vlrTicket decimal(18,4) = NULL,
-@vlrCV decimal(18,4) = NULL,
+@vlrContraVale decimal(18,4) = NULL,
 @vlrAssinada decimal(18,4) = NULL,
 @vlrCortesia decimal(18,4) = NULL,
-@vlrAcresDesc decimal(18,4) = NULL,
-@Acrescimo decimal(18,4) = NULL,
+@vlrAcrescimoDesconto decimal(18,4) = NULL,
+@Acrescimo bit = NULL,
 @CPF varchar(255) = NULL,
-@TelaTP varchar(255) = NULL,
-@vlrMesa decimal(18,4) = NULL,
-@TextoROD varchar(255) = NULL
+@Tela varchar(255) = NULL,
+@Mesa int = NULL,
+@TextoPromocional varchar(255) = NULL,
+@Cliente varchar(255) = NULL,
+@Endereco varchar(255) = NULL,
+@vlrContraValeRetorno decimal(18,4) = NULL,
+@TextoGerencial varchar(255) = NULL,
+@NumeroInicio varchar(20) = NULL,
+@NumeroFim varchar(20) = NULL,
+@PorSerial bit = NULL,
+@vlrConsumacao decimal(18,4) = NULL,
+@vlrTaxaEntrega decimal(18,4) = NULL,
+@ValorTotalConta decimal(18,4) = NULL,
+@Cidade varchar(255) = NULL,
+@nomeSetorVenda varchar(255) = NULL,
+@TaxaServico decimal(18,4) = NULL,
+@GuidVenda varchar(50) = NULL,
+@AcrescimoFracionado decimal(18,4) = NULL,
+@UsarPontosFidelidade bit = NULL,
+@ValorSubTotalConta decimal(18,4) = NULL
 AS
-INSERT INTO [G-ECF Pagamentos] ([Nsu], [Acrescimo], [CPF]) VALUES (@Nsu, @Acrescimo, @CPF)
+-- @NumeroInicio, @NumeroFim: the range of a report's numbers, as text ('' none)
+-- the payments and the receipt's texts of the sale queued (NSU) for the G-ECF manager (GECF_DAL.GetVenda reads them)
+INSERT INTO [G-ECF Pagamentos] ([Nsu], [Dinheiro], [Cheque], [Cartao], [Ticket], [Contra Vale], [Assinada], [Cortesia], [Acrescimo/Desconto], [Acrescimo], [CPF], [Tela], [Mesa], [Texto Promocional], [Cliente], [Endereco], [Contra Vale Retorno], [Texto Gerencial], [Numero Inicio], [Numero Fim], [Por Serial], [Consumacao], [TaxaEntrega], [ValorTotalConta], [Cidade], [nomeSetorVenda], [TaxaServico], [GuidVenda], [AcrescimoFracionado], [UsarPontosFidelidade], [ValorSubTotalConta])
+VALUES (@Nsu, @vlrDinheiro, @vlrCheque, @vlrCartao, @vlrTicket, @vlrContraVale, @vlrAssinada, @vlrCortesia, @vlrAcrescimoDesconto, @Acrescimo, @CPF, @Tela, @Mesa, @TextoPromocional, @Cliente, @Endereco, @vlrContraValeRetorno, @TextoGerencial, CAST(NULLIF(@NumeroInicio, '') AS int), CAST(NULLIF(@NumeroFim, '') AS int), @PorSerial, @vlrConsumacao, @vlrTaxaEntrega, @ValorTotalConta, @Cidade, @nomeSetorVenda, @TaxaServico, @GuidVenda, @AcrescimoFracionado, @UsarPontosFidelidade, @ValorSubTotalConta)
 GO
 CREATE PROCEDURE [Gera_Cartoes_Encerra_Pedido]
 AS
