@@ -4585,38 +4585,41 @@ CREATE TABLE [Operadoras] (
 )
 GO
 CREATE TABLE [ORCAMENTO] (
-[DESCONTO] decimal(18,4) NULL,
-[SUBTOTAL] decimal(18,4) NULL,
-[TOTAL] decimal(18,4) NULL,
-[VALOR_ENTREGA] decimal(18,4) NULL,
-[CANCELADO] bit NULL DEFAULT 0,
-[Código Cliente] int NULL,
+[ID_ORCAMENTO] int IDENTITY(1,1) NOT NULL,
 [Código Loja] int NULL,
-[Código Produto] float NULL,
+[Código Cliente] int NULL,
+[ESTADO_ORCAMENTO] int NULL DEFAULT 0,
+[SUBTOTAL] decimal(18,4) NULL,
+[DESCONTO] decimal(18,4) NULL,
+[VALOR_ENTREGA] decimal(18,4) NULL,
+[TOTAL] decimal(18,4) NULL,
 [DOCUMENTO_CLIENTE] varchar(100) NULL,
-[DTALTERACAO] datetime NULL,
-[DTCADASTRO] datetime NULL,
-[DT_ALTERACAO] datetime NULL,
-[DescontoSocioTorcedor] decimal(18,4) NULL,
-[ESTADO_ORCAMENTO] varchar(100) NULL,
-[ESTOQUE ONLINE] decimal(18,4) NULL,
-[FLG_ECF] varchar(100) NULL,
-[GuidVenda] varchar(50) NULL,
+[GuidVenda] uniqueidentifier NULL,
 [ID_DAV] int NULL,
-[ID_ORCAMENTO] int NULL,
-[ID_TIPO_NOTA] int NULL,
-[Nome Cliente] varchar(100) NULL,
-[Nome Produto] varchar(100) NULL,
-[OPERADOR] varchar(100) NULL,
-[OPERADOR_ALT] varchar(100) NULL,
+[DTCADASTRO] datetime NULL,
+[DTALTERACAO] datetime NULL,
 [OPERADOR_CAD] varchar(100) NULL,
-[PRECO] decimal(18,4) NULL,
+[OPERADOR_ALT] varchar(100) NULL,
+CONSTRAINT [PK_ORCAMENTO] PRIMARY KEY ([ID_ORCAMENTO])
+)
+GO
+CREATE TABLE [ITEM_ORCAMENTO] (
+[ID_ORCAMENTO] int NOT NULL,
+[Código Loja] int NULL,
+[SEQ_ITEM_ORCAMENTO] int IDENTITY(1,1) NOT NULL,
+[Código Produto] float NULL,
+[Nome Produto] varchar(100) NULL,
 [QUANTIDADE] decimal(18,4) NULL,
-[SEQ_ITEM_ORCAMENTO] int NULL,
-[Orcamento Atual] decimal(18,4) NULL,
-[lst Produto] decimal(18,4) NULL,
-[Item Atual] decimal(18,4) NULL,
-[Valor Desconto] decimal(18,4) NULL
+[PRECO] decimal(18,4) NULL,
+[DESCONTO] decimal(18,4) NULL DEFAULT 0,
+[DescontoSocioTorcedor] decimal(18,4) NULL,
+[ID_TIPO_NOTA] int NULL,
+[OPERADOR] varchar(100) NULL,
+[DT_ALTERACAO] datetime NULL,
+[CANCELADO] bit NULL DEFAULT 0,
+[ESTOQUE ONLINE] bit NULL DEFAULT 0,
+[GuidVenda] uniqueidentifier NULL,
+CONSTRAINT [PK_ITEM_ORCAMENTO] PRIMARY KEY ([SEQ_ITEM_ORCAMENTO])
 )
 GO
 CREATE TABLE [PAFECF_BLOCOVII] (
@@ -12010,45 +12013,83 @@ AS
 INSERT INTO [Operacao Central de Entrega] ([Pedido Bloqueado], [Pedido Nao Bloqueado], [Pedido Expedido]) VALUES (@Pedido_Bloqueado, @Pedido_Nao_Bloqueado, @Pedido_Expedido)
 GO
 CREATE PROCEDURE [ORCAMENTO_Excluir_Item]
-@Orcamento_Atual decimal(18,4) = NULL,
-@lst_Produto decimal(18,4) = NULL
+@NumeroOrcamento int = NULL,
+@Sequencial int = NULL
 AS
-DELETE FROM [ORCAMENTO] WHERE [Orcamento Atual] = @Orcamento_Atual AND [lst Produto] = @lst_Produto
+-- the item stays in the quote, cancelled; the quote's totals leave it out
+UPDATE [ITEM_ORCAMENTO] SET [CANCELADO] = 1, [DT_ALTERACAO] = GETDATE() WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND [SEQ_ITEM_ORCAMENTO] = @Sequencial
+UPDATE [ORCAMENTO] SET
+[SUBTOTAL] = (SELECT ISNULL(SUM([QUANTIDADE] * [PRECO]), 0) FROM [ITEM_ORCAMENTO] WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND ISNULL([CANCELADO], 0) = 0),
+[DESCONTO] = (SELECT ISNULL(SUM(ISNULL([DESCONTO], 0) + ISNULL([DescontoSocioTorcedor], 0)), 0) FROM [ITEM_ORCAMENTO] WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND ISNULL([CANCELADO], 0) = 0),
+[DTALTERACAO] = GETDATE()
+WHERE [ID_ORCAMENTO] = @NumeroOrcamento
+UPDATE [ORCAMENTO] SET [TOTAL] = [SUBTOTAL] - [DESCONTO] + ISNULL([VALOR_ENTREGA], 0) WHERE [ID_ORCAMENTO] = @NumeroOrcamento
+SELECT @Sequencial AS [SEQ_ITEM_ORCAMENTO]
 GO
 CREATE PROCEDURE [ORCAMENTO_Inserir]
-@Orcamento_Atual decimal(18,4) = NULL,
-@OrcamentoAtual varchar(255) = NULL,
-@OPERADOR varchar(255) = NULL,
-@OrcamentoAtual2 varchar(255) = NULL,
-@OrcamentoAtual3 varchar(255) = NULL
+@CodigoCliente int = NULL,
+@CodigoLoja int = NULL,
+@Operador varchar(255) = NULL,
+@EstadoOrcamento int = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [ORCAMENTO] ([Orcamento Atual], [OPERADOR]) VALUES (@Orcamento_Atual, @OPERADOR)
+-- a new quote, issued as a DAV (DAV_EMITIDOS) in the customer's name; answers the quote's number
+DECLARE @NumeroOrcamento int
+DECLARE @NumeroDAV int
+INSERT INTO [ORCAMENTO] ([Código Cliente], [Código Loja], [OPERADOR_CAD], [OPERADOR_ALT], [ESTADO_ORCAMENTO], [GuidVenda], [DTCADASTRO], [DTALTERACAO], [SUBTOTAL], [DESCONTO], [TOTAL], [VALOR_ENTREGA])
+VALUES (@CodigoCliente, @CodigoLoja, @Operador, @Operador, @EstadoOrcamento, @GuidVenda, GETDATE(), GETDATE(), 0, 0, 0, 0)
+SELECT @NumeroOrcamento = SCOPE_IDENTITY()
+SELECT @NumeroDAV = ISNULL(MAX([id_dav]), 0) + 1 FROM [DAV_EMITIDOS]
+INSERT INTO [DAV_EMITIDOS] ([id_dav], [ID_REFERENCIA], [NM_ADQUIRENTE])
+SELECT @NumeroDAV, @NumeroOrcamento, MAX([Nome Cliente]) FROM [Clientes] WHERE [Código Cliente] = @CodigoCliente AND [Loja] = @CodigoLoja
+UPDATE [ORCAMENTO] SET [ID_DAV] = @NumeroDAV WHERE [ID_ORCAMENTO] = @NumeroOrcamento
+SELECT @NumeroOrcamento AS [ID_ORCAMENTO]
 GO
 CREATE PROCEDURE [ORCAMENTO_Inserir_Item]
-@Orcamento_Atual decimal(18,4) = NULL,
-@OrcamentoAtual varchar(255) = NULL,
-@Código_Produto float = NULL,
-@Item_Atual decimal(18,4) = NULL,
-@Valor_Desconto decimal(18,4) = NULL,
-@ItemAtual decimal(18,4) = NULL,
-@OPERADOR varchar(255) = NULL,
-@ItemAtual2 decimal(18,4) = NULL,
+@NumeroOrcamento int = NULL,
+@CodigoLoja int = NULL,
+@CodigoProduto float = NULL,
+@Quantidade decimal(18,4) = NULL,
+@ValorDesconto decimal(18,4) = NULL,
+@TipoNota int = NULL,
+@Operador varchar(255) = NULL,
+@PrecoVenda decimal(18,4) = NULL,
 @DescontoSocioTorcedor decimal(18,4) = NULL,
-@OrcamentoAtual2 varchar(255) = NULL
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [ORCAMENTO] ([Orcamento Atual], [Código Produto], [Item Atual], [Valor Desconto], [OPERADOR], [DescontoSocioTorcedor]) VALUES (@Orcamento_Atual, @Código_Produto, @Item_Atual, @Valor_Desconto, @OPERADOR, @DescontoSocioTorcedor)
+-- an item of the quote, with the product's name; the quote's totals follow; answers the item's sequence
+DECLARE @Sequencial int
+INSERT INTO [ITEM_ORCAMENTO] ([ID_ORCAMENTO], [Código Loja], [Código Produto], [Nome Produto], [QUANTIDADE], [PRECO], [DESCONTO], [DescontoSocioTorcedor], [ID_TIPO_NOTA], [OPERADOR], [DT_ALTERACAO], [CANCELADO], [ESTOQUE ONLINE], [GuidVenda])
+SELECT @NumeroOrcamento, @CodigoLoja, @CodigoProduto, MAX([Nome Produto]), @Quantidade, @PrecoVenda, ISNULL(@ValorDesconto, 0), @DescontoSocioTorcedor, @TipoNota, @Operador, GETDATE(), 0, ISNULL(MAX(CAST([Estoque OnLine] AS int)), 0), @GuidVenda
+FROM [Estoque] WHERE [Código Produto] = @CodigoProduto AND [Loja] = @CodigoLoja
+SELECT @Sequencial = SCOPE_IDENTITY()
+UPDATE [ORCAMENTO] SET
+[SUBTOTAL] = (SELECT ISNULL(SUM([QUANTIDADE] * [PRECO]), 0) FROM [ITEM_ORCAMENTO] WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND ISNULL([CANCELADO], 0) = 0),
+[DESCONTO] = (SELECT ISNULL(SUM(ISNULL([DESCONTO], 0) + ISNULL([DescontoSocioTorcedor], 0)), 0) FROM [ITEM_ORCAMENTO] WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND ISNULL([CANCELADO], 0) = 0),
+[OPERADOR_ALT] = @Operador, [DTALTERACAO] = GETDATE()
+WHERE [ID_ORCAMENTO] = @NumeroOrcamento
+UPDATE [ORCAMENTO] SET [TOTAL] = [SUBTOTAL] - [DESCONTO] + ISNULL([VALOR_ENTREGA], 0) WHERE [ID_ORCAMENTO] = @NumeroOrcamento
+SELECT @Sequencial AS [SEQ_ITEM_ORCAMENTO]
 GO
 CREATE PROCEDURE [ORCAMENTO_Listar]
 @ID_ORCAMENTO int = NULL,
-@LOJA int = NULL
+@LOJA int = NULL,
+@ID_DAV int = NULL
 AS
-SELECT * FROM [ORCAMENTO] WHERE (@ID_ORCAMENTO IS NULL OR [ID_ORCAMENTO] = @ID_ORCAMENTO) AND (@LOJA IS NULL OR [Código Loja] = @LOJA)
+-- the store's quotes (newest first), or the one of a quote number or of a DAV number
+SELECT O.[ID_ORCAMENTO], O.[Código Loja], ISNULL(O.[Código Cliente], 0) AS [Código Cliente], ISNULL((SELECT MAX(C.[Nome Cliente]) FROM [Clientes] C WHERE C.[Código Cliente] = O.[Código Cliente] AND C.[Loja] = O.[Código Loja]), '') AS [Nome Cliente],
+ISNULL(O.[ESTADO_ORCAMENTO], 0) AS [ESTADO_ORCAMENTO], ISNULL(O.[SUBTOTAL], 0) AS [SUBTOTAL], ISNULL(O.[DESCONTO], 0) AS [DESCONTO], ISNULL(O.[TOTAL], 0) AS [TOTAL], ISNULL(O.[VALOR_ENTREGA], 0) AS [VALOR_ENTREGA],
+O.[DOCUMENTO_CLIENTE], O.[GuidVenda], O.[ID_DAV], O.[DTCADASTRO], O.[DTALTERACAO], O.[OPERADOR_CAD], O.[OPERADOR_ALT]
+FROM [ORCAMENTO] O
+WHERE O.[Código Loja] = @LOJA AND (@ID_ORCAMENTO IS NULL OR O.[ID_ORCAMENTO] = @ID_ORCAMENTO) AND (@ID_DAV IS NULL OR O.[ID_DAV] = @ID_DAV)
+ORDER BY O.[ID_ORCAMENTO] DESC
 GO
 CREATE PROCEDURE [ORCAMENTO_TOTAIS]
-@Orcamento_Atual decimal(18,4) = NULL,
-@Código_Loja int = NULL
+@NumeroOrcamento int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [ORCAMENTO] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT ISNULL([SUBTOTAL], 0) AS [SUBTOTAL], ISNULL([DESCONTO], 0) AS [DESCONTO], ISNULL([VALOR_ENTREGA], 0) AS [VALOR_ENTREGA], ISNULL([TOTAL], 0) AS [TOTAL]
+FROM [ORCAMENTO] WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [P_AtualizarDadosProduto]
 @codigoProduto float = NULL,
