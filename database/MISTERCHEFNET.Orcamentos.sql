@@ -45,7 +45,7 @@ CREATE PROCEDURE [ORCAMENTO_RETORNAAPROVACAO]
 AS
 -- an approval that failed half-way: the order it made goes, and its quote is open again
 UPDATE [ORCAMENTO] SET [ESTADO_ORCAMENTO] = 0, [DTALTERACAO] = GETDATE()
-WHERE [Código Loja] = @Loja AND [ID_ORCAMENTO] IN (SELECT [ID_ORCAMENTO] FROM [pedido] WHERE [ID_PEDIDO] = @CodigoPedido AND [Loja] = @Loja)
-DELETE FROM [pedido_item] WHERE [ID_PEDIDO] = @CodigoPedido AND [Loja] = @Loja
-DELETE FROM [pedido] WHERE [ID_PEDIDO] = @CodigoPedido AND [Loja] = @Loja
+WHERE [Código Loja] = @Loja AND [ID_ORCAMENTO] IN (SELECT [ID_ORCAMENTO] FROM [pedido] WHERE [ID_PEDIDO] = @CodigoPedido AND [Código Loja] = @Loja)
+DELETE FROM [pedido_item] WHERE [ID_PEDIDO] = @CodigoPedido AND [ID_PEDIDO] IN (SELECT [ID_PEDIDO] FROM [pedido] WHERE [Código Loja] = @Loja)
+DELETE FROM [pedido] WHERE [ID_PEDIDO] = @CodigoPedido AND [Código Loja] = @Loja
 GO
