@@ -1401,7 +1401,7 @@ CREATE TABLE [Configurações Entrega] (
 [Esta é a Central] varchar(100) NULL,
 [Habilitar Entrega Programada] bit NULL DEFAULT 0,
 [Habilitar Pedido em Espera] bit NULL DEFAULT 0,
-[Identificador de Chamadas] int NULL DEFAULT 0,
+[Identificador de Chamadas] varchar(100) NULL DEFAULT 0,
 [Imprimir Comprovante Troco no Caixa] bit NULL DEFAULT 0,
 [Imprimir Cupom na Expedição] bit NULL DEFAULT 0,
 [Imprimir Dados Cliente no Pedido] bit NULL DEFAULT 0,
@@ -1433,7 +1433,8 @@ CREATE TABLE [Configurações Entrega] (
 [Nome Cartão] varchar(100) NULL,
 [Nome Ticket] varchar(100) NULL,
 [Valor] decimal(18,4) NULL DEFAULT 0,
-[PagamentoTef] varchar(100) NULL
+[PagamentoTef] varchar(100) NULL,
+[Não Imprimir Cupom Entregador] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Configurações Fechamento Caixa] (
@@ -1684,7 +1685,7 @@ CREATE TABLE [Configurações Multilojas] (
 )
 GO
 CREATE TABLE [Configurações Periféricos] (
-[Porta ECF] int NULL DEFAULT 0,
+[Porta ECF] varchar(100) NULL DEFAULT 0,
 [Modelo ECF] varchar(100) NULL,
 [Checar Venda Bruta] bit NULL DEFAULT 0,
 [Caminho TEF Discado] varchar(255) NULL,
@@ -1718,7 +1719,8 @@ CREATE TABLE [Configurações Periféricos] (
 [Senha Abertura Gaveta] varchar(100) NULL,
 [Serial Display Torre Cliente] varchar(100) NULL,
 [Serial PinPad Pendura] varchar(100) NULL,
-[TEF Dedicado] varchar(100) NULL
+[TEF Dedicado] varchar(100) NULL,
+[Série ECF] varchar(100) NULL
 )
 GO
 CREATE TABLE [Configurações Rede] (
@@ -1816,7 +1818,8 @@ CREATE TABLE [ConfiguracoesFidelidadeWEB] (
 [FidelidadeWeb] bit NULL DEFAULT 0,
 [ImprimirSaldo] bit NULL DEFAULT 0,
 [PontoDobroSemanaAniversario] bit NULL DEFAULT 0,
-[SaldoPontoRecebimento] bit NULL DEFAULT 0
+[SaldoPontoRecebimento] bit NULL DEFAULT 0,
+[TempoChecagemEnvioPontoPendencia] int NULL DEFAULT 0
 )
 GO
 CREATE TABLE [ConfiguracoesSat] (
@@ -7549,7 +7552,7 @@ CREATE PROCEDURE [Configuracao_Balcao_Update]
 @Imprimir_Cozinha_Balcão bit = NULL,
 @Gravar_Cancelamentos_Histórico_F9_Balcão varchar(255) = NULL,
 @Pedir_Senha_Cancelamentos_F8_Balcão bit = NULL,
-@Balcao_Pedir_Senha_Cancelamentos_Menos varchar(255) = NULL,
+@Pedir_Senha_Cancelamentos_Menos_Balcao varchar(255) = NULL,
 @Perguntar_Nomes_Recebimento_Balcão varchar(255) = NULL,
 @Balcao_Imprimir_Tickets1a1 decimal(18,4) = NULL,
 @Balcao_Nao_Usar_Observacoes varchar(255) = NULL,
@@ -7569,7 +7572,7 @@ CREATE PROCEDURE [Configuracao_Balcao_Update]
 @PedirAtendenteAgente bit = NULL,
 @Balcao_Pedir_Dados_Consumidor_ECF_Recebimento varchar(255) = NULL
 AS
-UPDATE [Configurações Balcao] SET [Imprimir Bar Balcão] = @Imprimir_Bar_Balcão, [Imprimir Copa Balcão] = @Imprimir_Copa_Balcão, [Imprimir Copa2 Balcão] = @Imprimir_Copa2_Balcão, [Imprimir Copa3 Balcão] = @Imprimir_Copa3_Balcão, [Imprimir Cozinha Balcão] = @Imprimir_Cozinha_Balcão, [Gravar Cancelamentos Histórico F9 Balcão] = @Gravar_Cancelamentos_Histórico_F9_Balcão, [Pedir Senha Cancelamentos F8 Balcão] = @Pedir_Senha_Cancelamentos_F8_Balcão, [Perguntar Nomes Recebimento Balcão] = @Perguntar_Nomes_Recebimento_Balcão, [Balcao Imprimir Tickets1a1] = @Balcao_Imprimir_Tickets1a1, [Balcao Nao Usar Observacoes] = @Balcao_Nao_Usar_Observacoes, [Imprimir Todos Produtos no Relançamento] = @Imprimir_Todos_Produtos_no_Relançamento, [Imprimir Conferência de Produtos ao Suspender Balcão] = @Imprimir_Conferência_de_Produtos_ao_Suspender_Balcão, [Palavra Chave Ticket 1 a 1] = @Palavra_Chave_Ticket_1_a_1, [Bloquear Pedido Pendente] = @Bloquear_Pedido_Pendente, [Digitacao por Codigo no Touch] = @Digitacao_por_Codigo_no_Touch, [Imprimir Copa4 Balcão] = @Imprimir_Copa4_Balcão, [Imprimir Copa5 Balcão] = @Imprimir_Copa5_Balcão, [Imprimir Copa6 Balcão] = @Imprimir_Copa6_Balcão, [Imprimir Copa7 Balcão] = @Imprimir_Copa7_Balcão, [Imprimir Copa8 Balcão] = @Imprimir_Copa8_Balcão, [Imprimir Copa9 Balcão] = @Imprimir_Copa9_Balcão, [Imprimir Copa10 Balcão] = @Imprimir_Copa10_Balcão, [MotivoCancelamentoTouchScreen] = @MotivoCancelamentoTouchScreen, [PedirAtendenteAgente] = @PedirAtendenteAgente, [Balcao Pedir Dados Consumidor ECF Recebimento] = @Balcao_Pedir_Dados_Consumidor_ECF_Recebimento
+UPDATE [Configurações Balcao] SET [Imprimir Bar Balcão] = @Imprimir_Bar_Balcão, [Imprimir Copa Balcão] = @Imprimir_Copa_Balcão, [Imprimir Copa2 Balcão] = @Imprimir_Copa2_Balcão, [Imprimir Copa3 Balcão] = @Imprimir_Copa3_Balcão, [Imprimir Cozinha Balcão] = @Imprimir_Cozinha_Balcão, [Gravar Cancelamentos Histórico F9 Balcão] = @Gravar_Cancelamentos_Histórico_F9_Balcão, [Pedir Senha Cancelamentos F8 Balcão] = @Pedir_Senha_Cancelamentos_F8_Balcão, [Perguntar Nomes Recebimento Balcão] = @Perguntar_Nomes_Recebimento_Balcão, [Balcao Imprimir Tickets1a1] = @Balcao_Imprimir_Tickets1a1, [Balcao Nao Usar Observacoes] = @Balcao_Nao_Usar_Observacoes, [Imprimir Todos Produtos no Relançamento] = @Imprimir_Todos_Produtos_no_Relançamento, [Imprimir Conferência de Produtos ao Suspender Balcão] = @Imprimir_Conferência_de_Produtos_ao_Suspender_Balcão, [Palavra Chave Ticket 1 a 1] = @Palavra_Chave_Ticket_1_a_1, [Bloquear Pedido Pendente] = @Bloquear_Pedido_Pendente, [Digitacao por Codigo no Touch] = @Digitacao_por_Codigo_no_Touch, [Imprimir Copa4 Balcão] = @Imprimir_Copa4_Balcão, [Imprimir Copa5 Balcão] = @Imprimir_Copa5_Balcão, [Imprimir Copa6 Balcão] = @Imprimir_Copa6_Balcão, [Imprimir Copa7 Balcão] = @Imprimir_Copa7_Balcão, [Imprimir Copa8 Balcão] = @Imprimir_Copa8_Balcão, [Imprimir Copa9 Balcão] = @Imprimir_Copa9_Balcão, [Imprimir Copa10 Balcão] = @Imprimir_Copa10_Balcão, [MotivoCancelamentoTouchScreen] = @MotivoCancelamentoTouchScreen, [PedirAtendenteAgente] = @PedirAtendenteAgente, [Balcao Pedir Dados Consumidor ECF Recebimento] = @Balcao_Pedir_Dados_Consumidor_ECF_Recebimento, [Pedir Senha Cancelamentos F9 Balcão] = @Pedir_Senha_Cancelamentos_Menos_Balcao
 GO
 CREATE PROCEDURE [Configuracao_Boqueta_Update]
 @Imprimir_Boqueta_Mesa bit = NULL,
@@ -7696,9 +7699,9 @@ CREATE PROCEDURE [Configuracao_Cartao_Update]
 @Cobrar_Consumação bit = NULL,
 @Valor_Consumação_Homem varchar(255) = NULL,
 @Valor_Consumação_Mulher varchar(255) = NULL,
-@Cartao_Limite varchar(255) = NULL,
+@Limite_Consumo varchar(255) = NULL,
 @Valor_Limite_Homem varchar(255) = NULL,
-@p6 decimal(18,4) = NULL,
+@Valor_Limite_Mulher decimal(18,4) = NULL,
 @Cadastro_de_Portaria int = NULL,
 @Necessário_Gerar_Cartões varchar(255) = NULL,
 @Ingresso_Obrigatório_Portaria int = NULL,
@@ -7713,8 +7716,8 @@ CREATE PROCEDURE [Configuracao_Cartao_Update]
 @Entregar_na_Mesa int = NULL,
 @Happy_Hour_Inicio varchar(255) = NULL,
 @Happy_Hour_Fim varchar(255) = NULL,
-@Cartao_Numeracao_Inicial varchar(255) = NULL,
-@Cartao_Numeracao_Final varchar(255) = NULL,
+@Numeracao_Cartao_Restrita_Inicio varchar(255) = NULL,
+@Numeracao_Cartao_Restrita_Fim varchar(255) = NULL,
 @Consumação_Individual_por_Cartão varchar(255) = NULL,
 @Foto_Portaria int = NULL,
 @Enter_Para_Agrupamento varchar(255) = NULL,
@@ -7727,22 +7730,23 @@ CREATE PROCEDURE [Configuracao_Cartao_Update]
 @Limpar_Cadastro_Portaria_no_Abatimento_Pré_Pago varchar(255) = NULL,
 @Imprimir_Conferência_no_Recebimento_Pré_Pago varchar(255) = NULL,
 @Busca_Por_Telefone_na_Portaria int = NULL,
-@Cartao_Ticket_1_a_1 varchar(255) = NULL,
+@Imprimir_Tickets_1_a_1_Cartao varchar(255) = NULL,
 @Happy_Hour_Ativado varchar(255) = NULL,
 @Controle_de_Menor_Idade int = NULL
 AS
-UPDATE [Configurações Cartão] SET [Cobrar Consumação] = @Cobrar_Consumação, [Valor Consumação Homem] = CAST(NULLIF(REPLACE(@Valor_Consumação_Homem, ',', '.'), '') AS decimal(18,4)), [Valor Consumação Mulher] = CAST(NULLIF(REPLACE(@Valor_Consumação_Mulher, ',', '.'), '') AS decimal(18,4)), [Valor Limite Homem] = CAST(NULLIF(REPLACE(@Valor_Limite_Homem, ',', '.'), '') AS decimal(18,4)), [Cadastro de Portaria] = @Cadastro_de_Portaria, [Necessário Gerar Cartões] = @Necessário_Gerar_Cartões, [Ingresso Obrigatório Portaria] = @Ingresso_Obrigatório_Portaria, [Gerar Cartão Automático] = @Gerar_Cartão_Automático, [Liberar Micro Terminal] = @Liberar_Micro_Terminal, [Exibir Nomes Recebimento] = @Exibir_Nomes_Recebimento, [Bloquear Cartão Após Venda] = @Bloquear_Cartão_Após_Venda, [Cadastrar Mala Direta] = @Cadastrar_Mala_Direta, [Não Cobrar Serviço Abaixo Consumação] = @Não_Cobrar_Serviço_Abaixo_Consumação, [Não Exibir Total Cartão] = @Não_Exibir_Total_Cartão, [Entrar Mapa Sem Perguntar] = @Entrar_Mapa_Sem_Perguntar, [Entregar na Mesa] = @Entregar_na_Mesa, [Happy Hour Inicio] = @Happy_Hour_Inicio, [Happy Hour Fim] = @Happy_Hour_Fim, [Consumação Individual por Cartão] = @Consumação_Individual_por_Cartão, [Foto Portaria] = @Foto_Portaria, [Enter Para Agrupamento] = @Enter_Para_Agrupamento, [Imprimir Free Pass] = @Imprimir_Free_Pass, [Palavra Chave Free Pass] = @Palavra_Chave_Free_Pass, [RG Obrigatório Portaria] = @RG_Obrigatório_Portaria, [Cobrar Serviço Sobre Consumação Mínima] = @Cobrar_Serviço_Sobre_Consumação_Mínima, [Imprimir Nome Cliente no Ponto Produção] = @Imprimir_Nome_Cliente_no_Ponto_Produção, [Cartão Pré Pago] = @Cartão_Pré_Pago, [Limpar Cadastro Portaria no Abatimento Pré Pago] = @Limpar_Cadastro_Portaria_no_Abatimento_Pré_Pago, [Imprimir Conferência no Recebimento Pré Pago] = @Imprimir_Conferência_no_Recebimento_Pré_Pago, [Busca Por Telefone na Portaria] = @Busca_Por_Telefone_na_Portaria, [Happy Hour Ativado] = @Happy_Hour_Ativado WHERE [Controle de Menor Idade] = @Controle_de_Menor_Idade
+-- the store's one settings row
+UPDATE [Configurações Cartão] SET [Cobrar Consumação] = @Cobrar_Consumação, [Valor Consumação Homem] = CAST(NULLIF(REPLACE(@Valor_Consumação_Homem, ',', '.'), '') AS decimal(18,4)), [Valor Consumação Mulher] = CAST(NULLIF(REPLACE(@Valor_Consumação_Mulher, ',', '.'), '') AS decimal(18,4)), [Valor Limite Homem] = CAST(NULLIF(REPLACE(@Valor_Limite_Homem, ',', '.'), '') AS decimal(18,4)), [Cadastro de Portaria] = @Cadastro_de_Portaria, [Necessário Gerar Cartões] = @Necessário_Gerar_Cartões, [Ingresso Obrigatório Portaria] = @Ingresso_Obrigatório_Portaria, [Gerar Cartão Automático] = @Gerar_Cartão_Automático, [Liberar Micro Terminal] = @Liberar_Micro_Terminal, [Exibir Nomes Recebimento] = @Exibir_Nomes_Recebimento, [Bloquear Cartão Após Venda] = @Bloquear_Cartão_Após_Venda, [Cadastrar Mala Direta] = @Cadastrar_Mala_Direta, [Não Cobrar Serviço Abaixo Consumação] = @Não_Cobrar_Serviço_Abaixo_Consumação, [Não Exibir Total Cartão] = @Não_Exibir_Total_Cartão, [Entrar Mapa Sem Perguntar] = @Entrar_Mapa_Sem_Perguntar, [Entregar na Mesa] = @Entregar_na_Mesa, [Happy Hour Inicio] = @Happy_Hour_Inicio, [Happy Hour Fim] = @Happy_Hour_Fim, [Consumação Individual por Cartão] = @Consumação_Individual_por_Cartão, [Foto Portaria] = @Foto_Portaria, [Enter Para Agrupamento] = @Enter_Para_Agrupamento, [Imprimir Free Pass] = @Imprimir_Free_Pass, [Palavra Chave Free Pass] = @Palavra_Chave_Free_Pass, [RG Obrigatório Portaria] = @RG_Obrigatório_Portaria, [Cobrar Serviço Sobre Consumação Mínima] = @Cobrar_Serviço_Sobre_Consumação_Mínima, [Imprimir Nome Cliente no Ponto Produção] = @Imprimir_Nome_Cliente_no_Ponto_Produção, [Cartão Pré Pago] = @Cartão_Pré_Pago, [Limpar Cadastro Portaria no Abatimento Pré Pago] = @Limpar_Cadastro_Portaria_no_Abatimento_Pré_Pago, [Imprimir Conferência no Recebimento Pré Pago] = @Imprimir_Conferência_no_Recebimento_Pré_Pago, [Busca Por Telefone na Portaria] = @Busca_Por_Telefone_na_Portaria, [Happy Hour Ativado] = @Happy_Hour_Ativado, [Limite Consumo] = @Limite_Consumo, [Valor Limite Mulher] = @Valor_Limite_Mulher, [Numeracão Cartão Restrita Inicio] = @Numeracao_Cartao_Restrita_Inicio, [Numeração Cartão Restrita Fim] = @Numeracao_Cartao_Restrita_Fim, [Imprimir Tickets 1 a 1 Cartão] = @Imprimir_Tickets_1_a_1_Cartao, [Controle de Menor Idade] = @Controle_de_Menor_Idade
 GO
 CREATE PROCEDURE [Configuracao_Compras_Update]
-@Compras_Endereco_Email varchar(255) = NULL,
+@Email varchar(255) = NULL,
 @Nome_do_Email varchar(255) = NULL,
-@Compras_Servidor_SMTP varchar(255) = NULL,
+@Servidor_SMTP varchar(255) = NULL,
 @Enviar_Pedido_Email bit = NULL,
-@Compras_SMTPUsuario varchar(255) = NULL,
-@Compras_SMTPSenha varchar(255) = NULL,
+@Usuario_SMTP varchar(255) = NULL,
+@Senha_SMTP varchar(255) = NULL,
 @Atualizar_Custo_dos_Produtos_Compostos decimal(18,4) = NULL
 AS
-UPDATE [Configurações Compras] SET [Nome do Email] = @Nome_do_Email, [Enviar Pedido Email] = @Enviar_Pedido_Email, [Atualizar Custo dos Produtos Compostos] = @Atualizar_Custo_dos_Produtos_Compostos
+UPDATE [Configurações Compras] SET [Nome do Email] = @Nome_do_Email, [Enviar Pedido Email] = @Enviar_Pedido_Email, [Atualizar Custo dos Produtos Compostos] = @Atualizar_Custo_dos_Produtos_Compostos, [e-mail] = @Email, [smtp] = @Servidor_SMTP, [smtp Usuario] = @Usuario_SMTP, [smtp Senha] = @Senha_SMTP
 GO
 CREATE PROCEDURE [Configuracao_Contas_Update]
 @Imprimir_Comprovante_Pagamento varchar(255) = NULL,
@@ -7788,7 +7792,8 @@ CREATE PROCEDURE [Configuracao_Contas_Update]
 @ImprimirValoresConferenciaConta decimal(18,4) = NULL,
 @ImprimirSomenteNomeESaldoParaRecebimentoAssinada varchar(255) = NULL
 AS
-UPDATE [Configurações Conta] SET [Imprimir Comprovante Pagamento] = @Imprimir_Comprovante_Pagamento, [Permitir Receber Sem Imprimir Produtos] = @Permitir_Receber_Sem_Imprimir_Produtos, [Permitir Receber Sem Imprimir Conferência] = @Permitir_Receber_Sem_Imprimir_Conferência, [Imprimir Frase Serviço Não Obrigatório] = @Imprimir_Frase_Serviço_Não_Obrigatório, [Imprimir Produtos Preço Zero] = @Imprimir_Produtos_Preço_Zero, [Exibir Frações na Conta] = @Exibir_Frações_na_Conta, [Fechar Conta  Operador] = @Fechar_Conta_Operador, [Exibir Todos Atendentes na Conta] = @Exibir_Todos_Atendentes_na_Conta, [Senha para Fechar F6] = @Senha_para_Fechar_F6, [Exibir Tempo Permanência] = @Exibir_Tempo_Permanência, [Exibir Mensagem Troco] = @Exibir_Mensagem_Troco, [Imprimir Via Cliente Conta Assinada] = @Imprimir_Via_Cliente_Conta_Assinada, [Pedir Dados Cheque] = @Pedir_Dados_Cheque, [Contra Vale Obrigatório] = @Contra_Vale_Obrigatório, [Valor Mínimo Contra Vale] = CAST(NULLIF(REPLACE(@Valor_Mínimo_Contra_Vale, ',', '.'), '') AS decimal(18,4)), [Máximo Valor Repique] = CAST(NULLIF(REPLACE(@Máximo_Valor_Repique, ',', '.'), '') AS decimal(18,4)), [Não Permitir Fechamento F4] = @Não_Permitir_Fechamento_F4, [Não Permitir Fechamento F5] = @Não_Permitir_Fechamento_F5, [Pedir Senha Reabertura de Conta] = @Pedir_Senha_Reabertura_de_Conta, [Exibir Primeiro Pedido] = @Exibir_Primeiro_Pedido, [Imprime Produto 2 Linhas] = @Imprime_Produto_2_Linhas, [Imprime Cupom Como Senha Expandido] = @Imprime_Cupom_Como_Senha_Expandido, [Imprime Observacao do Produto] = @Imprime_Observacao_do_Produto, [Texto Identifica Consumidor] = @Texto_Identifica_Consumidor, [Alertar Repique Dinheiro] = @Alertar_Repique_Dinheiro, [PerguntarDesejaImprimirProdutosPontoProducao] = @PerguntarDesejaImprimirProdutosPontoProducao, [ImprimirValoresConferenciaConta] = @ImprimirValoresConferenciaConta, [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] = @ImprimirSomenteNomeESaldoParaRecebimentoAssinada WHERE [Número Pessoas Padrão Conta] = @Número_Pessoas_Padrão_Conta
+-- the store's one settings row
+UPDATE [Configurações Conta] SET [Imprimir Comprovante Pagamento] = @Imprimir_Comprovante_Pagamento, [Permitir Receber Sem Imprimir Produtos] = @Permitir_Receber_Sem_Imprimir_Produtos, [Permitir Receber Sem Imprimir Conferência] = @Permitir_Receber_Sem_Imprimir_Conferência, [Imprimir Frase Serviço Não Obrigatório] = @Imprimir_Frase_Serviço_Não_Obrigatório, [Imprimir Produtos Preço Zero] = @Imprimir_Produtos_Preço_Zero, [Exibir Frações na Conta] = @Exibir_Frações_na_Conta, [Fechar Conta  Operador] = @Fechar_Conta_Operador, [Exibir Todos Atendentes na Conta] = @Exibir_Todos_Atendentes_na_Conta, [Senha para Fechar F6] = @Senha_para_Fechar_F6, [Exibir Tempo Permanência] = @Exibir_Tempo_Permanência, [Exibir Mensagem Troco] = @Exibir_Mensagem_Troco, [Imprimir Via Cliente Conta Assinada] = @Imprimir_Via_Cliente_Conta_Assinada, [Pedir Dados Cheque] = @Pedir_Dados_Cheque, [Contra Vale Obrigatório] = @Contra_Vale_Obrigatório, [Valor Mínimo Contra Vale] = CAST(NULLIF(REPLACE(@Valor_Mínimo_Contra_Vale, ',', '.'), '') AS decimal(18,4)), [Máximo Valor Repique] = CAST(NULLIF(REPLACE(@Máximo_Valor_Repique, ',', '.'), '') AS decimal(18,4)), [Não Permitir Fechamento F4] = @Não_Permitir_Fechamento_F4, [Não Permitir Fechamento F5] = @Não_Permitir_Fechamento_F5, [Pedir Senha Reabertura de Conta] = @Pedir_Senha_Reabertura_de_Conta, [Exibir Primeiro Pedido] = @Exibir_Primeiro_Pedido, [Imprime Produto 2 Linhas] = @Imprime_Produto_2_Linhas, [Imprime Cupom Como Senha Expandido] = @Imprime_Cupom_Como_Senha_Expandido, [Imprime Observacao do Produto] = @Imprime_Observacao_do_Produto, [Texto Identifica Consumidor] = @Texto_Identifica_Consumidor, [Alertar Repique Dinheiro] = @Alertar_Repique_Dinheiro, [PerguntarDesejaImprimirProdutosPontoProducao] = @PerguntarDesejaImprimirProdutosPontoProducao, [ImprimirValoresConferenciaConta] = @ImprimirValoresConferenciaConta, [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] = @ImprimirSomenteNomeESaldoParaRecebimentoAssinada, [Número Pessoas Padrão Conta] = @Número_Pessoas_Padrão_Conta
 GO
 CREATE PROCEDURE [Configuracao_Controles_Update]
 @Não_Usar_Tela_Mesas bit = NULL,
@@ -7837,10 +7842,11 @@ CREATE PROCEDURE [Configuracao_Controles_Update]
 @EntradaMercadoriaBaixarXMLNFe varchar(255) = NULL,
 @EntradaMercadoriaValidarNFeOnline varchar(255) = NULL
 AS
-UPDATE [Configurações Controles] SET [Não Usar Tela Mesas] = @Não_Usar_Tela_Mesas, [Não Usar Tela Cartão] = @Não_Usar_Tela_Cartão, [Não Usar Tela Balcão] = @Não_Usar_Tela_Balcão, [Não Usar Tela Delivery] = @Não_Usar_Tela_Delivery, [Exibir Mensagem Pendura Bloqueada Delivery] = @Exibir_Mensagem_Pendura_Bloqueada_Delivery, [Usar Busca de Cliente por Loja] = @Usar_Busca_de_Cliente_por_Loja, [Copia Dados Local] = @Copia_Dados_Local, [Fornecedor Obrigatório no Cadastro de Produtos] = @Fornecedor_Obrigatório_no_Cadastro_de_Produtos, [Permitir Alterar Preço Compra Produto Composto] = @Permitir_Alterar_Preço_Compra_Produto_Composto, [senha_teclado_virtual] = @senha_teclado_virtual, [contabilizar_ticket_medio_produto] = @contabilizar_ticket_medio_produto, [ticket_medio_na_tela] = @ticket_medio_na_tela, [GeraBlocoHMensal] = @GeraBlocoHMensal, [GeraBlocoHFev] = @GeraBlocoHFev, [Solicitar_Sangria] = @Solicitar_Sangria, [Valor_Sangria] = CAST(NULLIF(REPLACE(@Valor_Sangria, ',', '.'), '') AS decimal(18,4)), [LancarDespedicioCancelamentoItem] = @LancarDespedicioCancelamentoItem, [BaixarDespedicioFechamentoCaixa] = @BaixarDespedicioFechamentoCaixa, [Teclado_Virtual_Para_Buscar_Cliente_Assinada] = @Teclado_Virtual_Para_Buscar_Cliente_Assinada, [Adicionar_Cliente_Assinada_com_Tecla_Enter] = @Adicionar_Cliente_Assinada_com_Tecla_Enter, [Receber_Com_Enter_telas_Touch] = @Receber_Com_Enter_telas_Touch, [ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal] = @ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal WHERE [Controle de Fidelidade] = @Controle_de_Fidelidade
+-- the store's one settings row
+UPDATE [Configurações Controles] SET [Não Usar Tela Mesas] = @Não_Usar_Tela_Mesas, [Não Usar Tela Cartão] = @Não_Usar_Tela_Cartão, [Não Usar Tela Balcão] = @Não_Usar_Tela_Balcão, [Não Usar Tela Delivery] = @Não_Usar_Tela_Delivery, [Exibir Mensagem Pendura Bloqueada Delivery] = @Exibir_Mensagem_Pendura_Bloqueada_Delivery, [Usar Busca de Cliente por Loja] = @Usar_Busca_de_Cliente_por_Loja, [Copia Dados Local] = @Copia_Dados_Local, [Fornecedor Obrigatório no Cadastro de Produtos] = @Fornecedor_Obrigatório_no_Cadastro_de_Produtos, [Permitir Alterar Preço Compra Produto Composto] = @Permitir_Alterar_Preço_Compra_Produto_Composto, [senha_teclado_virtual] = @senha_teclado_virtual, [contabilizar_ticket_medio_produto] = @contabilizar_ticket_medio_produto, [ticket_medio_na_tela] = @ticket_medio_na_tela, [GeraBlocoHMensal] = @GeraBlocoHMensal, [GeraBlocoHFev] = @GeraBlocoHFev, [Solicitar_Sangria] = @Solicitar_Sangria, [Valor_Sangria] = CAST(NULLIF(REPLACE(@Valor_Sangria, ',', '.'), '') AS decimal(18,4)), [LancarDespedicioCancelamentoItem] = @LancarDespedicioCancelamentoItem, [BaixarDespedicioFechamentoCaixa] = @BaixarDespedicioFechamentoCaixa, [Teclado_Virtual_Para_Buscar_Cliente_Assinada] = @Teclado_Virtual_Para_Buscar_Cliente_Assinada, [Adicionar_Cliente_Assinada_com_Tecla_Enter] = @Adicionar_Cliente_Assinada_com_Tecla_Enter, [Receber_Com_Enter_telas_Touch] = @Receber_Com_Enter_telas_Touch, [ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal] = @ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal, [Controle de Fidelidade] = @Controle_de_Fidelidade
 GO
 CREATE PROCEDURE [Configuracao_Entregas_Update]
-@Entrega_Taxa decimal(18,4) = NULL,
+@Taxa_Entrega decimal(18,4) = NULL,
 @Taxa_Entrega_Porcentagem decimal(18,4) = NULL,
 @Habilitar_Entrega_Programada bit = NULL,
 @Imprimir_Dados_Cliente_no_Pedido bit = NULL,
@@ -7848,37 +7854,39 @@ CREATE PROCEDURE [Configuracao_Entregas_Update]
 @Tempo_Limite_Padrão decimal(18,4) = NULL,
 @Muda_Cor_Faltando_Quanto_para_Padrão decimal(18,4) = NULL,
 @Muda_Cor_Faltando_Quanto_para_Hora_Combinada decimal(18,4) = NULL,
-@Entregas_Indentificador_Modelo varchar(255) = NULL,
-@Entregas_Identificador_Porta varchar(255) = NULL,
+@Identificador_de_Chamadas varchar(255) = NULL,
+@Serial_Identificador varchar(255) = NULL,
 @Imprimir_Comprovante_Troco_no_Caixa bit = NULL,
 @Usar_Cadastro_de_Ruas_e_CEP bit = NULL,
 @Imprimir_Todos_Produtos_no_Relançamento bit = NULL,
 @Usar_Controle_de_Tempo_de_Pedidos bit = NULL,
-@Entrega_Nao_Imprimir_Cupom_Entregador varchar(255) = NULL,
+@Nao_Imprimir_Cupom_Entregador varchar(255) = NULL,
 @Habilitar_Pedido_em_Espera bit = NULL,
-@Entrega_Solicitar_Operador varchar(255) = NULL,
-@NumeroEntregaPadrao decimal(18,4) = NULL,
+@Pedir_Operador varchar(255) = NULL,
+@Quantidade_Taxa_Entrega_Padrao decimal(18,4) = NULL,
 @Taxa_de_Entrega_por_Quantidade decimal(18,4) = NULL,
 @Usar_Central_de_Entregas bit = NULL,
-@Entrega_Central_Entega varchar(255) = NULL,
+@Esta_e_a_Central varchar(255) = NULL,
 @Numero_Loja_Central int = NULL,
 @Alerta_Historico_Cliente varchar(255) = NULL,
 @Avisar_Cliente_Inativo bit = NULL,
 @Nº_Dias_Cliente_Inativo int = NULL,
 @Avisar_Aniversariante_do_Mes int = NULL,
-@EP_Sinal decimal(18,4) = NULL,
-@EP_MSG varchar(255) = NULL,
+@EP_Sinal_Minimo_Obrigatorio decimal(18,4) = NULL,
+@EP_Msg_Cupom_Cliente varchar(255) = NULL,
 @Imprimir_Conferencia_Finalizacao bit = NULL,
 @Imprimir_Conferencia_Expedicao_Pedido bit = NULL
 AS
-UPDATE [Configurações Entrega] SET [Taxa Entrega Porcentagem] = @Taxa_Entrega_Porcentagem, [Habilitar Entrega Programada] = @Habilitar_Entrega_Programada, [Imprimir Dados Cliente no Pedido] = @Imprimir_Dados_Cliente_no_Pedido, [Imprimir Cupom na Expedição] = @Imprimir_Cupom_na_Expedição, [Tempo Limite Padrão] = @Tempo_Limite_Padrão, [Muda Cor Faltando Quanto para Padrão] = @Muda_Cor_Faltando_Quanto_para_Padrão, [Muda Cor Faltando Quanto para Hora Combinada] = @Muda_Cor_Faltando_Quanto_para_Hora_Combinada, [Imprimir Comprovante Troco no Caixa] = @Imprimir_Comprovante_Troco_no_Caixa, [Usar Cadastro de Ruas e CEP] = @Usar_Cadastro_de_Ruas_e_CEP, [Imprimir Todos Produtos no Relançamento] = @Imprimir_Todos_Produtos_no_Relançamento, [Usar Controle de Tempo de Pedidos] = @Usar_Controle_de_Tempo_de_Pedidos, [Habilitar Pedido em Espera] = @Habilitar_Pedido_em_Espera, [Taxa de Entrega por Quantidade] = @Taxa_de_Entrega_por_Quantidade, [Usar Central de Entregas] = @Usar_Central_de_Entregas, [Alerta Historico Cliente] = @Alerta_Historico_Cliente, [Avisar Cliente Inativo] = @Avisar_Cliente_Inativo, [Avisar Aniversariante do Mes] = @Avisar_Aniversariante_do_Mes, [Imprimir_Conferencia_Finalizacao] = @Imprimir_Conferencia_Finalizacao, [Imprimir_Conferencia_Expedicao_Pedido] = @Imprimir_Conferencia_Expedicao_Pedido WHERE [Numero Loja Central] = @Numero_Loja_Central AND [Nº Dias Cliente Inativo] = @Nº_Dias_Cliente_Inativo
+-- the store's one settings row
+UPDATE [Configurações Entrega] SET [Taxa Entrega Porcentagem] = @Taxa_Entrega_Porcentagem, [Habilitar Entrega Programada] = @Habilitar_Entrega_Programada, [Imprimir Dados Cliente no Pedido] = @Imprimir_Dados_Cliente_no_Pedido, [Imprimir Cupom na Expedição] = @Imprimir_Cupom_na_Expedição, [Tempo Limite Padrão] = @Tempo_Limite_Padrão, [Muda Cor Faltando Quanto para Padrão] = @Muda_Cor_Faltando_Quanto_para_Padrão, [Muda Cor Faltando Quanto para Hora Combinada] = @Muda_Cor_Faltando_Quanto_para_Hora_Combinada, [Imprimir Comprovante Troco no Caixa] = @Imprimir_Comprovante_Troco_no_Caixa, [Usar Cadastro de Ruas e CEP] = @Usar_Cadastro_de_Ruas_e_CEP, [Imprimir Todos Produtos no Relançamento] = @Imprimir_Todos_Produtos_no_Relançamento, [Usar Controle de Tempo de Pedidos] = @Usar_Controle_de_Tempo_de_Pedidos, [Habilitar Pedido em Espera] = @Habilitar_Pedido_em_Espera, [Taxa de Entrega por Quantidade] = @Taxa_de_Entrega_por_Quantidade, [Usar Central de Entregas] = @Usar_Central_de_Entregas, [Alerta Historico Cliente] = @Alerta_Historico_Cliente, [Avisar Cliente Inativo] = @Avisar_Cliente_Inativo, [Avisar Aniversariante do Mes] = @Avisar_Aniversariante_do_Mes, [Imprimir_Conferencia_Finalizacao] = @Imprimir_Conferencia_Finalizacao, [Imprimir_Conferencia_Expedicao_Pedido] = @Imprimir_Conferencia_Expedicao_Pedido, [Taxa Entrega] = @Taxa_Entrega, [Identificador de Chamadas] = @Identificador_de_Chamadas, [Serial Identificador] = @Serial_Identificador, [Não Imprimir Cupom Entregador] = @Nao_Imprimir_Cupom_Entregador, [Pedir Operador] = @Pedir_Operador, [Quantidade Taxa Entrega Padrao] = @Quantidade_Taxa_Entrega_Padrao, [Esta é a Central] = @Esta_e_a_Central, [EP_SINAL_MINIMO_OBRIGATORIO] = @EP_Sinal_Minimo_Obrigatorio, [EP_MSG_CUPOM_CLIENTE] = @EP_Msg_Cupom_Cliente, [Numero Loja Central] = @Numero_Loja_Central, [Nº Dias Cliente Inativo] = @Nº_Dias_Cliente_Inativo
 GO
 CREATE PROCEDURE [Configuracao_Entregas_Update_Servidor]
 @Tempo_Entrega_Padrão varchar(255) = NULL,
 @Numero_de_Pedidos_Entregue_no_Tempo_Padrão int = NULL,
 @Tempo_Adicional_para_Pedidos varchar(255) = NULL
 AS
-UPDATE [Configurações Entrega] SET [Tempo Entrega Padrão] = @Tempo_Entrega_Padrão, [Tempo Adicional para Pedidos] = @Tempo_Adicional_para_Pedidos WHERE [Numero de Pedidos Entregue no Tempo Padrão] = @Numero_de_Pedidos_Entregue_no_Tempo_Padrão
+-- the store's one settings row
+UPDATE [Configurações Entrega] SET [Tempo Entrega Padrão] = @Tempo_Entrega_Padrão, [Tempo Adicional para Pedidos] = @Tempo_Adicional_para_Pedidos, [Numero de Pedidos Entregue no Tempo Padrão] = @Numero_de_Pedidos_Entregue_no_Tempo_Padrão
 GO
 CREATE PROCEDURE [Configuracao_Geral_Update]
 @Nº_Loja varchar(255) = NULL,
@@ -7892,7 +7900,8 @@ CREATE PROCEDURE [Configuracao_Geral_Update]
 @EnderecoCliFinalNaNfeRetornoConsignacao varchar(255) = NULL,
 @EnderecoCliFinalNaNfeRetornoComodato varchar(255) = NULL
 AS
-UPDATE [Configurações Geral] SET [Bairro] = @Bairro, [DDD] = @DDD, [País] = @País, [Pedir Dados Consumidor ECF] = @Pedir_Dados_Consumidor_ECF, [Email] = @Email, [ConcessaoDF] = @ConcessaoDF, [EnderecoCliFinalNaNfeRetornoConsignacao] = @EnderecoCliFinalNaNfeRetornoConsignacao, [EnderecoCliFinalNaNfeRetornoComodato] = @EnderecoCliFinalNaNfeRetornoComodato WHERE [Nº Loja] = @Nº_Loja
+-- the store's one settings row; @multilojas 1 (the developer's mode, MinhaConfiguracao): the store number itself may change
+UPDATE [Configurações Geral] SET [Bairro] = @Bairro, [DDD] = @DDD, [País] = @País, [Pedir Dados Consumidor ECF] = @Pedir_Dados_Consumidor_ECF, [Email] = @Email, [ConcessaoDF] = @ConcessaoDF, [EnderecoCliFinalNaNfeRetornoConsignacao] = @EnderecoCliFinalNaNfeRetornoConsignacao, [EnderecoCliFinalNaNfeRetornoComodato] = @EnderecoCliFinalNaNfeRetornoComodato, [Nº Loja] = CASE WHEN @multilojas = 1 OR [Nº Loja] IS NULL THEN @Nº_Loja ELSE [Nº Loja] END
 GO
 CREATE PROCEDURE [Configuracao_Monitor_Update]
 @Imprimir_Monitor_Mesa bit = NULL,
@@ -8028,31 +8037,31 @@ CREATE PROCEDURE [Configuracao_Perifericos_Update]
 @Imprimir_Conferência_Produtos varchar(255) = NULL,
 @Não_Imprimir_Código_Interno_Cupom int = NULL,
 @Modelo_ECF varchar(255) = NULL,
-@Perifericos_Serie_ECF varchar(255) = NULL,
+@Serie_ECF varchar(255) = NULL,
 @Modelo_Gaveta varchar(255) = NULL,
 @Controle_Abertura_Gaveta int = NULL,
-@Perifericos_Display_Torre varchar(255) = NULL,
+@Modelo_Display_Torre_Cliente varchar(255) = NULL,
 @Serial_Display_Torre_Cliente varchar(255) = NULL,
 @Modelo_PinPad_Pendura varchar(255) = NULL,
 @Modelo_Etiqueta_Balança varchar(255) = NULL,
 @Caminho_TEF_Discado varchar(255) = NULL,
-@Perifericos_Caminho_TEF_Discado varchar(255) = NULL,
+@Caminho_TEF_Dedicado varchar(255) = NULL,
 @Número_Vias_TEF int = NULL,
 @Dividir_Vários_Cupons_Para_Cartão_Crédito varchar(255) = NULL,
 @Serial_PinPad_Pendura varchar(255) = NULL,
-@Bematech_Restaurante varchar(255) = NULL,
+@ECF_Restaurante varchar(255) = NULL,
 @Balança_Porta_Serial varchar(255) = NULL,
 @Balança_Bits_por_Segundo varchar(255) = NULL,
 @Balança_Paridade varchar(255) = NULL,
 @Balança_Bits_de_Dados varchar(255) = NULL,
 @Balança_Bits_de_Parada varchar(255) = NULL,
 @Senha_Abertura_Gaveta varchar(255) = NULL,
-@Perifericos_Serial_ECF varchar(255) = NULL,
+@Porta_ECF varchar(255) = NULL,
 @multilojas varchar(255) = NULL,
 @Caminho_TEF_Hipercard varchar(255) = NULL,
-@Perifericos_GECF_Remoto varchar(255) = NULL,
-@Perifericos_TEF_Direcao varchar(255) = NULL,
-@Perifericos_Balanca_Protocolo varchar(255) = NULL,
+@GECF_Remoto varchar(255) = NULL,
+@TEF_Dedicado varchar(255) = NULL,
+@Balanca_Protocolo varchar(255) = NULL,
 @IPServidorTEF varchar(255) = NULL,
 @CodigoEmpresaTEF varchar(255) = NULL,
 @CaminhoArquivoIntegracaoCatraca text = NULL,
@@ -8060,7 +8069,9 @@ CREATE PROCEDURE [Configuracao_Perifericos_Update]
 @RecebimentoComanda varchar(255) = NULL,
 @ImprimirRelatoriosImpressoraCaixa bit = NULL
 AS
-UPDATE [Configurações Periféricos] SET [Imprimir Conferência Produtos] = @Imprimir_Conferência_Produtos, [Não Imprimir Código Interno Cupom] = @Não_Imprimir_Código_Interno_Cupom, [Modelo ECF] = @Modelo_ECF, [Modelo Gaveta] = @Modelo_Gaveta, [Serial Display Torre Cliente] = @Serial_Display_Torre_Cliente, [Modelo PinPad Pendura] = @Modelo_PinPad_Pendura, [Modelo Etiqueta Balança] = @Modelo_Etiqueta_Balança, [Caminho TEF Discado] = @Caminho_TEF_Discado, [Dividir Vários Cupons Para Cartão Crédito] = @Dividir_Vários_Cupons_Para_Cartão_Crédito, [Serial PinPad Pendura] = @Serial_PinPad_Pendura, [Balança Porta Serial] = @Balança_Porta_Serial, [Balança Bits por Segundo] = @Balança_Bits_por_Segundo, [Balança Paridade] = @Balança_Paridade, [Balança Bits de Dados] = @Balança_Bits_de_Dados, [Balança Bits de Parada] = @Balança_Bits_de_Parada, [Senha Abertura Gaveta] = @Senha_Abertura_Gaveta, [Caminho TEF Hipercard] = @Caminho_TEF_Hipercard, [IPServidorTEF] = @IPServidorTEF, [CaminhoArquivoIntegracaoCatraca] = @CaminhoArquivoIntegracaoCatraca, [MascaraIntegracaoCatraca] = @MascaraIntegracaoCatraca, [RecebimentoComanda] = @RecebimentoComanda, [ImprimirRelatoriosImpressoraCaixa] = @ImprimirRelatoriosImpressoraCaixa WHERE [Controle Abertura Gaveta] = @Controle_Abertura_Gaveta AND [Número Vias TEF] = @Número_Vias_TEF AND [CodigoEmpresaTEF] = @CodigoEmpresaTEF
+-- the store's one settings row
+-- unused: @multilojas (the developer's mode the screen computes (MinhaConfiguracao); the values it sends are written alike)
+UPDATE [Configurações Periféricos] SET [Imprimir Conferência Produtos] = @Imprimir_Conferência_Produtos, [Não Imprimir Código Interno Cupom] = @Não_Imprimir_Código_Interno_Cupom, [Modelo ECF] = @Modelo_ECF, [Modelo Gaveta] = @Modelo_Gaveta, [Serial Display Torre Cliente] = @Serial_Display_Torre_Cliente, [Modelo PinPad Pendura] = @Modelo_PinPad_Pendura, [Modelo Etiqueta Balança] = @Modelo_Etiqueta_Balança, [Caminho TEF Discado] = @Caminho_TEF_Discado, [Dividir Vários Cupons Para Cartão Crédito] = @Dividir_Vários_Cupons_Para_Cartão_Crédito, [Serial PinPad Pendura] = @Serial_PinPad_Pendura, [Balança Porta Serial] = @Balança_Porta_Serial, [Balança Bits por Segundo] = @Balança_Bits_por_Segundo, [Balança Paridade] = @Balança_Paridade, [Balança Bits de Dados] = @Balança_Bits_de_Dados, [Balança Bits de Parada] = @Balança_Bits_de_Parada, [Senha Abertura Gaveta] = @Senha_Abertura_Gaveta, [Caminho TEF Hipercard] = @Caminho_TEF_Hipercard, [IPServidorTEF] = @IPServidorTEF, [CaminhoArquivoIntegracaoCatraca] = @CaminhoArquivoIntegracaoCatraca, [MascaraIntegracaoCatraca] = @MascaraIntegracaoCatraca, [RecebimentoComanda] = @RecebimentoComanda, [ImprimirRelatoriosImpressoraCaixa] = @ImprimirRelatoriosImpressoraCaixa, [Série ECF] = @Serie_ECF, [Modelo Display Torre Cliente] = @Modelo_Display_Torre_Cliente, [Caminho TEF Dedicado] = @Caminho_TEF_Dedicado, [ECF Restaurante] = @ECF_Restaurante, [Porta ECF] = @Porta_ECF, [G-ECF Remoto] = @GECF_Remoto, [TEF Dedicado] = @TEF_Dedicado, [BalancaProtoloco] = @Balanca_Protocolo, [Controle Abertura Gaveta] = @Controle_Abertura_Gaveta, [Número Vias TEF] = @Número_Vias_TEF, [CodigoEmpresaTEF] = @CodigoEmpresaTEF
 GO
 CREATE PROCEDURE [Configuracao_Usuarios_Inserir]
 @Codigo float = NULL,
@@ -8113,7 +8124,8 @@ CREATE PROCEDURE [Configuracao_Vendas_Update]
 @GravarServicoComoProduto varchar(255) = NULL,
 @ImpressaoPendente varchar(255) = NULL
 AS
-UPDATE [Configurações Vendas] SET [Cobrar Serviço] = @Cobrar_Serviço, [Valor Serviço] = CAST(NULLIF(REPLACE(@Valor_Serviço, ',', '.'), '') AS decimal(18,4)), [Pedir Atendente] = @Pedir_Atendente, [Cobrar Frações Pelo Preço Maior] = @Cobrar_Frações_Pelo_Preço_Maior, [Enter Para Cardápio] = @Enter_Para_Cardápio, [Não Imprimir Produtos F3] = @Não_Imprimir_Produtos_F3, [Ocultar Detalhes Mapa] = @Ocultar_Detalhes_Mapa, [Bloquear Enter Para Mapa] = @Bloquear_Enter_Para_Mapa, [Baixar Estoque On Line] = @Baixar_Estoque_On_Line, [Busca Padrão Pendura] = @Busca_Padrão_Pendura, [Senha Para Cortesia] = @Senha_Para_Cortesia, [Texto Serviço] = @Texto_Serviço, [Checar Importação Tabela Produtos] = @Checar_Importação_Tabela_Produtos, [Checar Importação Clientes] = @Checar_Importação_Clientes, [Usar Observações por Subgrupo] = @Usar_Observações_por_Subgrupo, [Imprimir Comprovante de Transferência de Item] = @Imprimir_Comprovante_de_Transferência_de_Item, [Pedir Senha para Transferência de Item] = @Pedir_Senha_para_Transferência_de_Item, [Tecla de Atalho sem Quantidade] = @Tecla_de_Atalho_sem_Quantidade, [Não Carrega Ultimo Atendente] = @Não_Carrega_Ultimo_Atendente, [Pede Senha do Atendente] = @Pede_Senha_do_Atendente, [Trazer Itens Como Transferidos] = @Trazer_Itens_Como_Transferidos, [Imprimir Comprovante Cancelamento F9] = @Imprimir_Comprovante_Cancelamento_F9, [Aplicar Desconto Padrão Somente Subtotal] = @Aplicar_Desconto_Padrão_Somente_Subtotal, [Optar Por Repique] = @Optar_Por_Repique, [RS_Obriga_ID_Consumidor] = @RS_Obriga_ID_Consumidor, [PedirSomenteCPF] = @PedirSomenteCPF, [GravarServicoComoProduto] = @GravarServicoComoProduto, [ImpressaoPendente] = @ImpressaoPendente WHERE [Controle de Tablita] = @Controle_de_Tablita
+-- the store's one settings row
+UPDATE [Configurações Vendas] SET [Cobrar Serviço] = @Cobrar_Serviço, [Valor Serviço] = CAST(NULLIF(REPLACE(@Valor_Serviço, ',', '.'), '') AS decimal(18,4)), [Pedir Atendente] = @Pedir_Atendente, [Cobrar Frações Pelo Preço Maior] = @Cobrar_Frações_Pelo_Preço_Maior, [Enter Para Cardápio] = @Enter_Para_Cardápio, [Não Imprimir Produtos F3] = @Não_Imprimir_Produtos_F3, [Ocultar Detalhes Mapa] = @Ocultar_Detalhes_Mapa, [Bloquear Enter Para Mapa] = @Bloquear_Enter_Para_Mapa, [Baixar Estoque On Line] = @Baixar_Estoque_On_Line, [Busca Padrão Pendura] = @Busca_Padrão_Pendura, [Senha Para Cortesia] = @Senha_Para_Cortesia, [Texto Serviço] = @Texto_Serviço, [Checar Importação Tabela Produtos] = @Checar_Importação_Tabela_Produtos, [Checar Importação Clientes] = @Checar_Importação_Clientes, [Usar Observações por Subgrupo] = @Usar_Observações_por_Subgrupo, [Imprimir Comprovante de Transferência de Item] = @Imprimir_Comprovante_de_Transferência_de_Item, [Pedir Senha para Transferência de Item] = @Pedir_Senha_para_Transferência_de_Item, [Tecla de Atalho sem Quantidade] = @Tecla_de_Atalho_sem_Quantidade, [Não Carrega Ultimo Atendente] = @Não_Carrega_Ultimo_Atendente, [Pede Senha do Atendente] = @Pede_Senha_do_Atendente, [Trazer Itens Como Transferidos] = @Trazer_Itens_Como_Transferidos, [Imprimir Comprovante Cancelamento F9] = @Imprimir_Comprovante_Cancelamento_F9, [Aplicar Desconto Padrão Somente Subtotal] = @Aplicar_Desconto_Padrão_Somente_Subtotal, [Optar Por Repique] = @Optar_Por_Repique, [RS_Obriga_ID_Consumidor] = @RS_Obriga_ID_Consumidor, [PedirSomenteCPF] = @PedirSomenteCPF, [GravarServicoComoProduto] = @GravarServicoComoProduto, [ImpressaoPendente] = @ImpressaoPendente, [Controle de Tablita] = @Controle_de_Tablita
 GO
 CREATE PROCEDURE [Configuracoes_Balcao_Seleciona]
 AS
@@ -8162,17 +8174,17 @@ SELECT * FROM [ConfiguracoesFidelidadeWEB]
 GO
 CREATE PROCEDURE [Configuracoes_FidelidadeWeb_Update]
 @FidelidadeWeb bit = NULL,
-@Fidelidade_ExibirSaldodePontosnoRecebimento varchar(255) = NULL,
+@SaldoPontoRecebimento varchar(255) = NULL,
 @ImprimirSaldo bit = NULL,
 @AbrirTelaFidelidadeWebAutomaticamente bit = NULL,
-@Fidelidade_Servidor varchar(255) = NULL,
-@Fidelidade_DiasParaExpirarOsPontos varchar(255) = NULL,
+@EnderecoServico varchar(255) = NULL,
+@ExpiracaoPonto varchar(255) = NULL,
 @DiasParaConsultarPontos varchar(255) = NULL,
 @PontoDobroSemanaAniversario bit = NULL,
-@Fidelidade_FatorDeConversao varchar(255) = NULL,
-@Fidelidade_TempoChecagemEnvioPontoPendencia decimal(18,4) = NULL
+@FatorConversaoPontoCompra varchar(255) = NULL,
+@TempoChecagemEnvioPontoPendencia decimal(18,4) = NULL
 AS
-UPDATE [ConfiguracoesFidelidadeWEB] SET [FidelidadeWeb] = @FidelidadeWeb, [ImprimirSaldo] = @ImprimirSaldo, [AbrirTelaFidelidadeWebAutomaticamente] = @AbrirTelaFidelidadeWebAutomaticamente, [DiasParaConsultarPontos] = CAST(NULLIF(REPLACE(@DiasParaConsultarPontos, ',', '.'), '') AS decimal(18,4)), [PontoDobroSemanaAniversario] = @PontoDobroSemanaAniversario
+UPDATE [ConfiguracoesFidelidadeWEB] SET [FidelidadeWeb] = @FidelidadeWeb, [ImprimirSaldo] = @ImprimirSaldo, [AbrirTelaFidelidadeWebAutomaticamente] = @AbrirTelaFidelidadeWebAutomaticamente, [DiasParaConsultarPontos] = CAST(NULLIF(REPLACE(@DiasParaConsultarPontos, ',', '.'), '') AS decimal(18,4)), [PontoDobroSemanaAniversario] = @PontoDobroSemanaAniversario, [SaldoPontoRecebimento] = @SaldoPontoRecebimento, [EnderecoServico] = @EnderecoServico, [ExpiracaoPonto] = @ExpiracaoPonto, [FatorConversaoPontoCompra] = @FatorConversaoPontoCompra, [TempoChecagemEnvioPontoPendencia] = @TempoChecagemEnvioPontoPendencia
 GO
 CREATE PROCEDURE [Configuracoes_Financeiro_Seleciona]
 AS
