@@ -1338,7 +1338,8 @@ CREATE TABLE [Configurações Conta] (
 [TelefoneAlerj] varchar(20) NULL,
 [TelefoneProcon] varchar(20) NULL,
 [Texto Identifica Consumidor] varchar(255) NULL,
-[Valor Mínimo Contra Vale] decimal(18,4) NULL DEFAULT 0
+[Valor Mínimo Contra Vale] decimal(18,4) NULL DEFAULT 0,
+[Imprimir Tempo Permanência] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Configurações Controles] (
@@ -7762,38 +7763,38 @@ CREATE PROCEDURE [Configuracao_Contas_Update]
 @Exibir_Mensagem_Troco varchar(255) = NULL,
 @Imprimir_Via_Cliente_Conta_Assinada varchar(255) = NULL,
 @Pedir_Dados_Cheque varchar(255) = NULL,
-@Conta_Imprimir_Total_Pessoa varchar(255) = NULL,
+@Imprimir_Divisao_Conta varchar(255) = NULL,
 @Número_Pessoas_Padrão_Conta int = NULL,
 @Contra_Vale_Obrigatório varchar(255) = NULL,
 @Valor_Mínimo_Contra_Vale varchar(255) = NULL,
 @Máximo_Valor_Repique varchar(255) = NULL,
-@Conta_Msg_Promocional1 varchar(255) = NULL,
-@Conta_Msg_Promocional2 varchar(255) = NULL,
-@Conta_Msg_Promocional3 varchar(255) = NULL,
+@Mensagem_Promocional_Linha_1 varchar(255) = NULL,
+@Mensagem_Promocional_Linha_2 varchar(255) = NULL,
+@Mensagem_Promocional_Linha_3 varchar(255) = NULL,
 @Não_Permitir_Fechamento_F4 varchar(255) = NULL,
 @Não_Permitir_Fechamento_F5 varchar(255) = NULL,
 @Pedir_Senha_Reabertura_de_Conta varchar(255) = NULL,
 @Exibir_Primeiro_Pedido varchar(255) = NULL,
-@Conta_Imprimir_Tempo_Permanencia varchar(255) = NULL,
-@Conta_Senha_Para_Receber_Valor_Abaixo_Total varchar(255) = NULL,
-@Conta_Asterisco_Finaliza varchar(255) = NULL,
+@Imprimir_Tempo_Permanencia varchar(255) = NULL,
+@Senha_Para_Receber_Sem_Servico varchar(255) = NULL,
+@Asterisco_Recebe varchar(255) = NULL,
 @Imprime_Produto_2_Linhas varchar(255) = NULL,
 @Imprime_Cupom_Como_Senha_Expandido varchar(255) = NULL,
 @Imprime_Observacao_do_Produto varchar(255) = NULL,
-@Conta_Identificar_Consumidor varchar(255) = NULL,
+@Identifica_Consumidor varchar(255) = NULL,
 @Texto_Identifica_Consumidor varchar(255) = NULL,
 @Alertar_Repique_Dinheiro varchar(255) = NULL,
-@EndProcon varchar(255) = NULL,
-@EndAlerj varchar(255) = NULL,
-@TelProcon varchar(255) = NULL,
-@TelAlerj varchar(255) = NULL,
+@EnderecoProcon varchar(255) = NULL,
+@EnderecoAlerj varchar(255) = NULL,
+@TelefoneProcon varchar(255) = NULL,
+@TelefoneAlerj varchar(255) = NULL,
 @PerguntarDesejaImprimirProdutosPontoProducao varchar(255) = NULL,
 @ImprimeHoraConferenciaProduto bit = NULL,
 @ImprimirValoresConferenciaConta decimal(18,4) = NULL,
 @ImprimirSomenteNomeESaldoParaRecebimentoAssinada varchar(255) = NULL
 AS
 -- the store's one settings row
-UPDATE [Configurações Conta] SET [Imprimir Comprovante Pagamento] = @Imprimir_Comprovante_Pagamento, [Permitir Receber Sem Imprimir Produtos] = @Permitir_Receber_Sem_Imprimir_Produtos, [Permitir Receber Sem Imprimir Conferência] = @Permitir_Receber_Sem_Imprimir_Conferência, [Imprimir Frase Serviço Não Obrigatório] = @Imprimir_Frase_Serviço_Não_Obrigatório, [Imprimir Produtos Preço Zero] = @Imprimir_Produtos_Preço_Zero, [Exibir Frações na Conta] = @Exibir_Frações_na_Conta, [Fechar Conta  Operador] = @Fechar_Conta_Operador, [Exibir Todos Atendentes na Conta] = @Exibir_Todos_Atendentes_na_Conta, [Senha para Fechar F6] = @Senha_para_Fechar_F6, [Exibir Tempo Permanência] = @Exibir_Tempo_Permanência, [Exibir Mensagem Troco] = @Exibir_Mensagem_Troco, [Imprimir Via Cliente Conta Assinada] = @Imprimir_Via_Cliente_Conta_Assinada, [Pedir Dados Cheque] = @Pedir_Dados_Cheque, [Contra Vale Obrigatório] = @Contra_Vale_Obrigatório, [Valor Mínimo Contra Vale] = CAST(NULLIF(REPLACE(@Valor_Mínimo_Contra_Vale, ',', '.'), '') AS decimal(18,4)), [Máximo Valor Repique] = CAST(NULLIF(REPLACE(@Máximo_Valor_Repique, ',', '.'), '') AS decimal(18,4)), [Não Permitir Fechamento F4] = @Não_Permitir_Fechamento_F4, [Não Permitir Fechamento F5] = @Não_Permitir_Fechamento_F5, [Pedir Senha Reabertura de Conta] = @Pedir_Senha_Reabertura_de_Conta, [Exibir Primeiro Pedido] = @Exibir_Primeiro_Pedido, [Imprime Produto 2 Linhas] = @Imprime_Produto_2_Linhas, [Imprime Cupom Como Senha Expandido] = @Imprime_Cupom_Como_Senha_Expandido, [Imprime Observacao do Produto] = @Imprime_Observacao_do_Produto, [Texto Identifica Consumidor] = @Texto_Identifica_Consumidor, [Alertar Repique Dinheiro] = @Alertar_Repique_Dinheiro, [PerguntarDesejaImprimirProdutosPontoProducao] = @PerguntarDesejaImprimirProdutosPontoProducao, [ImprimirValoresConferenciaConta] = @ImprimirValoresConferenciaConta, [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] = @ImprimirSomenteNomeESaldoParaRecebimentoAssinada, [Número Pessoas Padrão Conta] = @Número_Pessoas_Padrão_Conta
+UPDATE [Configurações Conta] SET [Imprimir Comprovante Pagamento] = @Imprimir_Comprovante_Pagamento, [Permitir Receber Sem Imprimir Produtos] = @Permitir_Receber_Sem_Imprimir_Produtos, [Permitir Receber Sem Imprimir Conferência] = @Permitir_Receber_Sem_Imprimir_Conferência, [Imprimir Frase Serviço Não Obrigatório] = @Imprimir_Frase_Serviço_Não_Obrigatório, [Imprimir Produtos Preço Zero] = @Imprimir_Produtos_Preço_Zero, [Exibir Frações na Conta] = @Exibir_Frações_na_Conta, [Fechar Conta  Operador] = @Fechar_Conta_Operador, [Exibir Todos Atendentes na Conta] = @Exibir_Todos_Atendentes_na_Conta, [Senha para Fechar F6] = @Senha_para_Fechar_F6, [Exibir Tempo Permanência] = @Exibir_Tempo_Permanência, [Exibir Mensagem Troco] = @Exibir_Mensagem_Troco, [Imprimir Via Cliente Conta Assinada] = @Imprimir_Via_Cliente_Conta_Assinada, [Pedir Dados Cheque] = @Pedir_Dados_Cheque, [Contra Vale Obrigatório] = @Contra_Vale_Obrigatório, [Valor Mínimo Contra Vale] = CAST(NULLIF(REPLACE(@Valor_Mínimo_Contra_Vale, ',', '.'), '') AS decimal(18,4)), [Máximo Valor Repique] = CAST(NULLIF(REPLACE(@Máximo_Valor_Repique, ',', '.'), '') AS decimal(18,4)), [Não Permitir Fechamento F4] = @Não_Permitir_Fechamento_F4, [Não Permitir Fechamento F5] = @Não_Permitir_Fechamento_F5, [Pedir Senha Reabertura de Conta] = @Pedir_Senha_Reabertura_de_Conta, [Exibir Primeiro Pedido] = @Exibir_Primeiro_Pedido, [Imprime Produto 2 Linhas] = @Imprime_Produto_2_Linhas, [Imprime Cupom Como Senha Expandido] = @Imprime_Cupom_Como_Senha_Expandido, [Imprime Observacao do Produto] = @Imprime_Observacao_do_Produto, [Texto Identifica Consumidor] = @Texto_Identifica_Consumidor, [Alertar Repique Dinheiro] = @Alertar_Repique_Dinheiro, [PerguntarDesejaImprimirProdutosPontoProducao] = @PerguntarDesejaImprimirProdutosPontoProducao, [ImprimirValoresConferenciaConta] = @ImprimirValoresConferenciaConta, [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] = @ImprimirSomenteNomeESaldoParaRecebimentoAssinada, [Número Pessoas Padrão Conta] = @Número_Pessoas_Padrão_Conta, [Imprimir Divisão Conta] = @Imprimir_Divisao_Conta, [Mensagem Promocional Linha 1] = @Mensagem_Promocional_Linha_1, [Mensagem Promocional Linha 2] = @Mensagem_Promocional_Linha_2, [Mensagem Promocional Linha 3] = @Mensagem_Promocional_Linha_3, [Imprimir Tempo Permanência] = @Imprimir_Tempo_Permanencia, [Senha Para Receber Sem Serviço] = @Senha_Para_Receber_Sem_Servico, [Asterisco Recebe] = @Asterisco_Recebe, [Identifica Consumidor] = @Identifica_Consumidor, [EnderecoProcon] = @EnderecoProcon, [EnderecoAlerj] = @EnderecoAlerj, [TelefoneProcon] = @TelefoneProcon, [TelefoneAlerj] = @TelefoneAlerj, [ImprimeHoraConferenciaProduto] = @ImprimeHoraConferenciaProduto
 GO
 CREATE PROCEDURE [Configuracao_Controles_Update]
 @Não_Usar_Tela_Mesas bit = NULL,
@@ -7992,13 +7993,13 @@ GO
 CREATE PROCEDURE [Configuracao_Multilojas_Update]
 @MultiLojas_Gerar_Contas_Pagar_Transferencia_Mercadoria varchar(255) = NULL,
 @MultiLojas_Importar_Tabela_Cartao_Ocorrencia decimal(18,4) = NULL,
-@MultiLojas_Importar_Tabela_Comissao varchar(255) = NULL,
-@MultiLojas_Importar_Tabela_Desconto varchar(255) = NULL,
-@MultiLojas_Importar_Tabela_Produto varchar(255) = NULL,
+@Importar_Tabela_Comissao varchar(255) = NULL,
+@Importar_Tabela_Desconto varchar(255) = NULL,
+@Importar_Tabela_Produto varchar(255) = NULL,
 @Importar_Tabela_Contra_Vale_Emitido int = NULL,
 @Importar_Tabela_Conciliacao_de_Caixa int = NULL,
-@MultiLojas_Importar_Tabela_Cartao_Ocorrencia2 varchar(255) = NULL,
-@MultiLojas_Importar_Tabela_Cartao_Pago varchar(255) = NULL,
+@Importar_Tabela_Cartoes_Ocorrencias varchar(255) = NULL,
+@Importar_Tabela_Cartoes_Pagos varchar(255) = NULL,
 @Importar_Tabela_Conta_Cancelada bit = NULL,
 @Importar_Tabela_Pedido_Cancelado bit = NULL,
 @Importar_Tabela_Conta_Corrente_Assinada int = NULL,
@@ -8007,17 +8008,17 @@ CREATE PROCEDURE [Configuracao_Multilojas_Update]
 @Importar_Tabela_Giro_de_Mesa int = NULL,
 @Importar_Tabela_Transferencia_Mesa int = NULL,
 @MultiLojas_Nao_Importar_Preco_Venda_Estoque decimal(18,4) = NULL,
-@MultiLojas_Nao_Importar_Tributos_Estoque varchar(255) = NULL,
-@MultiLojas_Nao_Importar_Local_Impressao_Estoque varchar(255) = NULL,
+@Nao_Importar_Tributos varchar(255) = NULL,
+@Nao_Importar_Local_Impressao varchar(255) = NULL,
 @Bloquear_Cadastro_de_Ruas_e_CEP varchar(255) = NULL,
 @MultiLojas_Importar_Importar_Ponto_Cliente int = NULL,
-@MultiLojas_Importar_Importar_Sangrias varchar(255) = NULL,
+@Importar_Tabela_Sangrias varchar(255) = NULL,
 @Importar_Tabela_Mapa_Resumo int = NULL,
 @MultiLojas_Atualiza_Preco_Compra_Tranferencia decimal(18,4) = NULL,
-@MultiLojas_Nao_Importar_Adicionais_Estoque varchar(255) = NULL,
-@MultiLojas_Nao_Importar_Promocoes_Estoque varchar(255) = NULL,
-@MultiLojas_Nao_Importar_Ordenacao_Touch_Estoque varchar(255) = NULL,
-@MultiLojas_Nao_Importar_Mais_Vendidos_Estoque varchar(255) = NULL,
+@Nao_Importar_Adicionais varchar(255) = NULL,
+@Nao_Importar_Promocoes varchar(255) = NULL,
+@Nao_Importar_Ordenacao_Touch varchar(255) = NULL,
+@Nao_Importar_Mais_Vendidos varchar(255) = NULL,
 @Cadastro_Produtos_Não_Importar_Fornecedor int = NULL,
 @Cadastro_Produtos_Não_Importar_Codigo_Referencia int = NULL,
 @Cadastro_Produtos_Não_Importar_Nao_Exibir_Cardapio int = NULL,
@@ -8031,7 +8032,7 @@ CREATE PROCEDURE [Configuracao_Multilojas_Update]
 @EmailNotificacaoSSL varchar(255) = NULL,
 @MultiLojas_ReplicarCadastro varchar(255) = NULL
 AS
-UPDATE [Configurações Multilojas] SET [MultiLojas Gerar Contas Pagar Transferencia Mercadoria] = @MultiLojas_Gerar_Contas_Pagar_Transferencia_Mercadoria, [MultiLojas Importar Tabela Cartao Ocorrencia] = @MultiLojas_Importar_Tabela_Cartao_Ocorrencia, [Importar Tabela Contra Vale Emitido] = @Importar_Tabela_Contra_Vale_Emitido, [Importar Tabela Conciliacao de Caixa] = @Importar_Tabela_Conciliacao_de_Caixa, [Importar Tabela Conta Cancelada] = @Importar_Tabela_Conta_Cancelada, [Importar Tabela Pedido Cancelado] = @Importar_Tabela_Pedido_Cancelado, [Importar Tabela Conta Corrente Assinada] = @Importar_Tabela_Conta_Corrente_Assinada, [Importar Tabela Livro Fiscal] = @Importar_Tabela_Livro_Fiscal, [Importar Tabela Conta Reimpressa] = @Importar_Tabela_Conta_Reimpressa, [Importar Tabela Giro de Mesa] = @Importar_Tabela_Giro_de_Mesa, [Importar Tabela Transferencia Mesa] = @Importar_Tabela_Transferencia_Mesa, [MultiLojas Nao Importar Preco Venda Estoque] = @MultiLojas_Nao_Importar_Preco_Venda_Estoque, [Bloquear Cadastro de Ruas e CEP] = @Bloquear_Cadastro_de_Ruas_e_CEP, [MultiLojas Importar Importar Ponto Cliente] = @MultiLojas_Importar_Importar_Ponto_Cliente, [Importar Tabela Mapa Resumo] = @Importar_Tabela_Mapa_Resumo, [MultiLojas Atualiza Preco Compra Tranferencia] = @MultiLojas_Atualiza_Preco_Compra_Tranferencia, [Cadastro Produtos Não Importar Fornecedor] = @Cadastro_Produtos_Não_Importar_Fornecedor, [Cadastro Produtos Não Importar Codigo Referencia] = @Cadastro_Produtos_Não_Importar_Codigo_Referencia, [Cadastro Produtos Não Importar Nao Exibir Cardapio] = @Cadastro_Produtos_Não_Importar_Nao_Exibir_Cardapio, [Multilojas ReplicaLoja] = @Multilojas_ReplicaLoja, [Multilojas ReplicaMix] = @Multilojas_ReplicaMix, [EmailNotificacao] = @EmailNotificacao, [EmailNotificacaoRemetente] = @EmailNotificacaoRemetente, [EmailNotificacaoSenha] = @EmailNotificacaoSenha, [EmailNotificacaoServidor] = @EmailNotificacaoServidor, [EmailNotificacaoPorta] = @EmailNotificacaoPorta, [EmailNotificacaoSSL] = @EmailNotificacaoSSL, [MultiLojas ReplicarCadastro] = @MultiLojas_ReplicarCadastro
+UPDATE [Configurações Multilojas] SET [MultiLojas Gerar Contas Pagar Transferencia Mercadoria] = @MultiLojas_Gerar_Contas_Pagar_Transferencia_Mercadoria, [MultiLojas Importar Tabela Cartao Ocorrencia] = @MultiLojas_Importar_Tabela_Cartao_Ocorrencia, [Importar Tabela Contra Vale Emitido] = @Importar_Tabela_Contra_Vale_Emitido, [Importar Tabela Conciliacao de Caixa] = @Importar_Tabela_Conciliacao_de_Caixa, [Importar Tabela Conta Cancelada] = @Importar_Tabela_Conta_Cancelada, [Importar Tabela Pedido Cancelado] = @Importar_Tabela_Pedido_Cancelado, [Importar Tabela Conta Corrente Assinada] = @Importar_Tabela_Conta_Corrente_Assinada, [Importar Tabela Livro Fiscal] = @Importar_Tabela_Livro_Fiscal, [Importar Tabela Conta Reimpressa] = @Importar_Tabela_Conta_Reimpressa, [Importar Tabela Giro de Mesa] = @Importar_Tabela_Giro_de_Mesa, [Importar Tabela Transferencia Mesa] = @Importar_Tabela_Transferencia_Mesa, [MultiLojas Nao Importar Preco Venda Estoque] = @MultiLojas_Nao_Importar_Preco_Venda_Estoque, [Bloquear Cadastro de Ruas e CEP] = @Bloquear_Cadastro_de_Ruas_e_CEP, [MultiLojas Importar Importar Ponto Cliente] = @MultiLojas_Importar_Importar_Ponto_Cliente, [Importar Tabela Mapa Resumo] = @Importar_Tabela_Mapa_Resumo, [MultiLojas Atualiza Preco Compra Tranferencia] = @MultiLojas_Atualiza_Preco_Compra_Tranferencia, [Cadastro Produtos Não Importar Fornecedor] = @Cadastro_Produtos_Não_Importar_Fornecedor, [Cadastro Produtos Não Importar Codigo Referencia] = @Cadastro_Produtos_Não_Importar_Codigo_Referencia, [Cadastro Produtos Não Importar Nao Exibir Cardapio] = @Cadastro_Produtos_Não_Importar_Nao_Exibir_Cardapio, [Multilojas ReplicaLoja] = @Multilojas_ReplicaLoja, [Multilojas ReplicaMix] = @Multilojas_ReplicaMix, [EmailNotificacao] = @EmailNotificacao, [EmailNotificacaoRemetente] = @EmailNotificacaoRemetente, [EmailNotificacaoSenha] = @EmailNotificacaoSenha, [EmailNotificacaoServidor] = @EmailNotificacaoServidor, [EmailNotificacaoPorta] = @EmailNotificacaoPorta, [EmailNotificacaoSSL] = @EmailNotificacaoSSL, [MultiLojas ReplicarCadastro] = @MultiLojas_ReplicarCadastro, [Importar Tabela Comissao] = @Importar_Tabela_Comissao, [Importar Tabela Desconto] = @Importar_Tabela_Desconto, [Importar Tabela Produto] = @Importar_Tabela_Produto, [Importar Tabela Cartoes Ocorrencias] = @Importar_Tabela_Cartoes_Ocorrencias, [Importar Tabela Cartoes Pagos] = @Importar_Tabela_Cartoes_Pagos, [Cadastro Produtos Não Importar Tributos] = @Nao_Importar_Tributos, [Cadastro Produtos Não Importar Local Impressão] = @Nao_Importar_Local_Impressao, [Importar Tabela Sangrias] = @Importar_Tabela_Sangrias, [Cadastro Produtos Não Importar Adicionais] = @Nao_Importar_Adicionais, [Cadastro Produtos Não Importar Promoções] = @Nao_Importar_Promocoes, [Cadastro Produtos Não Importar Ordenação Touch] = @Nao_Importar_Ordenacao_Touch, [Cadastro Produtos Não Importar Mais Vendidos] = @Nao_Importar_Mais_Vendidos
 GO
 CREATE PROCEDURE [Configuracao_Perifericos_Update]
 @Imprimir_Conferência_Produtos varchar(255) = NULL,
@@ -8085,33 +8086,33 @@ CREATE PROCEDURE [Configuracao_Vendas_Update]
 @Cobrar_Serviço bit = NULL,
 @Valor_Serviço varchar(255) = NULL,
 @Pedir_Atendente varchar(255) = NULL,
-@Vendas_Codigo_Barras varchar(255) = NULL,
+@Usar_Leitor_Codigo_Barras varchar(255) = NULL,
 @Cobrar_Frações_Pelo_Preço_Maior decimal(18,4) = NULL,
-@Vendas_Pedir_Senha_Cancelamento varchar(255) = NULL,
+@Senha_Para_Cancelamentos varchar(255) = NULL,
 @Enter_Para_Cardápio varchar(255) = NULL,
 @Não_Imprimir_Produtos_F3 varchar(255) = NULL,
-@Vendas_Cabecalho_Pedido varchar(255) = NULL,
+@Imprimir_Cabecalho_Nos_Pedidos varchar(255) = NULL,
 @Ocultar_Detalhes_Mapa varchar(255) = NULL,
 @Bloquear_Enter_Para_Mapa varchar(255) = NULL,
 @Controle_de_Tablita int = NULL,
-@Vendas_Nao_Arrendondar_UmTerco_Relatorios varchar(255) = NULL,
-@Vendas_NDiasPendura varchar(255) = NULL,
-@Vendas_Numeracao_Inicial_Mesa varchar(255) = NULL,
-@Vendas_Numeracao_Final_Mesa varchar(255) = NULL,
+@Nao_Arredondar_Um_Terco_Relatorios varchar(255) = NULL,
+@Numero_Dias_Conta_Assinada varchar(255) = NULL,
+@Numeracao_Mesa_Restrita_Inicio varchar(255) = NULL,
+@Numeracao_Mesa_Restrita_Fim varchar(255) = NULL,
 @Baixar_Estoque_On_Line varchar(255) = NULL,
 @Busca_Padrão_Pendura varchar(255) = NULL,
-@Vendas_Pedir_Senha_Pendura varchar(255) = NULL,
+@Senha_Para_Conta_Assinada varchar(255) = NULL,
 @Senha_Para_Cortesia varchar(255) = NULL,
 @Texto_Serviço varchar(255) = NULL,
 @Checar_Importação_Tabela_Produtos int = NULL,
 @Checar_Importação_Clientes int = NULL,
 @Usar_Observações_por_Subgrupo varchar(255) = NULL,
-@Vendas_CortesiaExclusivo varchar(255) = NULL,
-@Imprimir_Comprovante_de_Transferência_de_Item varchar(255) = NULL,
-@Vendas_Imprimir_Comprovante_Transferencia_Item varchar(255) = NULL,
+@Cortesia_Exclusiva varchar(255) = NULL,
+@Imprimir_Comprovante_Transferencia_Mesa varchar(255) = NULL,
+@Imprimir_Comprovante_Transferencia_Item varchar(255) = NULL,
 @Pedir_Senha_para_Transferência_de_Item varchar(255) = NULL,
-@Vendas_Procura_Observacao_Codigo varchar(255) = NULL,
-@Vendas_Checar_Importacao_Funcionario varchar(255) = NULL,
+@Procurar_Observacao_Pelo_Codigo varchar(255) = NULL,
+@Checar_Importacao_Funcionarios varchar(255) = NULL,
 @Tecla_de_Atalho_sem_Quantidade decimal(18,4) = NULL,
 @Não_Carrega_Ultimo_Atendente varchar(255) = NULL,
 @Pede_Senha_do_Atendente varchar(255) = NULL,
@@ -8125,7 +8126,7 @@ CREATE PROCEDURE [Configuracao_Vendas_Update]
 @ImpressaoPendente varchar(255) = NULL
 AS
 -- the store's one settings row
-UPDATE [Configurações Vendas] SET [Cobrar Serviço] = @Cobrar_Serviço, [Valor Serviço] = CAST(NULLIF(REPLACE(@Valor_Serviço, ',', '.'), '') AS decimal(18,4)), [Pedir Atendente] = @Pedir_Atendente, [Cobrar Frações Pelo Preço Maior] = @Cobrar_Frações_Pelo_Preço_Maior, [Enter Para Cardápio] = @Enter_Para_Cardápio, [Não Imprimir Produtos F3] = @Não_Imprimir_Produtos_F3, [Ocultar Detalhes Mapa] = @Ocultar_Detalhes_Mapa, [Bloquear Enter Para Mapa] = @Bloquear_Enter_Para_Mapa, [Baixar Estoque On Line] = @Baixar_Estoque_On_Line, [Busca Padrão Pendura] = @Busca_Padrão_Pendura, [Senha Para Cortesia] = @Senha_Para_Cortesia, [Texto Serviço] = @Texto_Serviço, [Checar Importação Tabela Produtos] = @Checar_Importação_Tabela_Produtos, [Checar Importação Clientes] = @Checar_Importação_Clientes, [Usar Observações por Subgrupo] = @Usar_Observações_por_Subgrupo, [Imprimir Comprovante de Transferência de Item] = @Imprimir_Comprovante_de_Transferência_de_Item, [Pedir Senha para Transferência de Item] = @Pedir_Senha_para_Transferência_de_Item, [Tecla de Atalho sem Quantidade] = @Tecla_de_Atalho_sem_Quantidade, [Não Carrega Ultimo Atendente] = @Não_Carrega_Ultimo_Atendente, [Pede Senha do Atendente] = @Pede_Senha_do_Atendente, [Trazer Itens Como Transferidos] = @Trazer_Itens_Como_Transferidos, [Imprimir Comprovante Cancelamento F9] = @Imprimir_Comprovante_Cancelamento_F9, [Aplicar Desconto Padrão Somente Subtotal] = @Aplicar_Desconto_Padrão_Somente_Subtotal, [Optar Por Repique] = @Optar_Por_Repique, [RS_Obriga_ID_Consumidor] = @RS_Obriga_ID_Consumidor, [PedirSomenteCPF] = @PedirSomenteCPF, [GravarServicoComoProduto] = @GravarServicoComoProduto, [ImpressaoPendente] = @ImpressaoPendente, [Controle de Tablita] = @Controle_de_Tablita
+UPDATE [Configurações Vendas] SET [Cobrar Serviço] = @Cobrar_Serviço, [Valor Serviço] = CAST(NULLIF(REPLACE(@Valor_Serviço, ',', '.'), '') AS decimal(18,4)), [Pedir Atendente] = @Pedir_Atendente, [Cobrar Frações Pelo Preço Maior] = @Cobrar_Frações_Pelo_Preço_Maior, [Enter Para Cardápio] = @Enter_Para_Cardápio, [Não Imprimir Produtos F3] = @Não_Imprimir_Produtos_F3, [Ocultar Detalhes Mapa] = @Ocultar_Detalhes_Mapa, [Bloquear Enter Para Mapa] = @Bloquear_Enter_Para_Mapa, [Baixar Estoque On Line] = @Baixar_Estoque_On_Line, [Busca Padrão Pendura] = @Busca_Padrão_Pendura, [Senha Para Cortesia] = @Senha_Para_Cortesia, [Texto Serviço] = @Texto_Serviço, [Checar Importação Tabela Produtos] = @Checar_Importação_Tabela_Produtos, [Checar Importação Clientes] = @Checar_Importação_Clientes, [Usar Observações por Subgrupo] = @Usar_Observações_por_Subgrupo, [Imprimir Comprovante de Transferência de Mesa/Cartão] = @Imprimir_Comprovante_Transferencia_Mesa, [Pedir Senha para Transferência de Item] = @Pedir_Senha_para_Transferência_de_Item, [Tecla de Atalho sem Quantidade] = @Tecla_de_Atalho_sem_Quantidade, [Não Carrega Ultimo Atendente] = @Não_Carrega_Ultimo_Atendente, [Pede Senha do Atendente] = @Pede_Senha_do_Atendente, [Trazer Itens Como Transferidos] = @Trazer_Itens_Como_Transferidos, [Imprimir Comprovante Cancelamento F9] = @Imprimir_Comprovante_Cancelamento_F9, [Aplicar Desconto Padrão Somente Subtotal] = @Aplicar_Desconto_Padrão_Somente_Subtotal, [Optar Por Repique] = @Optar_Por_Repique, [RS_Obriga_ID_Consumidor] = @RS_Obriga_ID_Consumidor, [PedirSomenteCPF] = @PedirSomenteCPF, [GravarServicoComoProduto] = @GravarServicoComoProduto, [ImpressaoPendente] = @ImpressaoPendente, [Controle de Tablita] = @Controle_de_Tablita, [Usar Leitor Código Barras] = @Usar_Leitor_Codigo_Barras, [Senha Para Cancelamentos] = @Senha_Para_Cancelamentos, [Imprimir Cabeçalho Nos Pedidos] = @Imprimir_Cabecalho_Nos_Pedidos, [Não Arrendondar 1/3 Relatórios] = @Nao_Arredondar_Um_Terco_Relatorios, [Número Dias Conta Assinada] = @Numero_Dias_Conta_Assinada, [Numeração Mesa Restrita Inicio] = @Numeracao_Mesa_Restrita_Inicio, [Numeração Mesa Restrita Fim] = @Numeracao_Mesa_Restrita_Fim, [Senha Para Conta Assinada] = @Senha_Para_Conta_Assinada, [Cortesia Exclusiva] = @Cortesia_Exclusiva, [Imprimir Comprovante de Transferência de Item] = @Imprimir_Comprovante_Transferencia_Item, [Procurar Observação Pelo Código] = @Procurar_Observacao_Pelo_Codigo, [Checar Importação Funcionários] = @Checar_Importacao_Funcionarios
 GO
 CREATE PROCEDURE [Configuracoes_Balcao_Seleciona]
 AS
