@@ -1,0 +1,36 @@
+CREATE PROCEDURE [Proc_Rel_57_ListagemPlanoConta]
+AS
+SELECT [Número Plano], [Nome Conta], [Percentual Esperado], [Operador] FROM [Plano de Contas] ORDER BY [Número Plano], [Nome Conta]
+GO
+CREATE PROCEDURE [Proc_Rel_58_ListagemFornecedor]
+AS
+SELECT [Nome Fornecedor], [Contato], [DDD], [Telefone], [Fax], [e-mail], [Cidade] FROM [Fornecedores] ORDER BY [Nome Fornecedor]
+GO
+CREATE PROCEDURE [Proc_Rel_59_ListagemMotivoCancelamento]
+AS
+SELECT [Cancelamento], [Operador] FROM [Motivos Cancelamento] ORDER BY [Cancelamento]
+GO
+CREATE PROCEDURE [Proc_Rel_51_PontoCliente]
+@CodigoOperador int = NULL
+AS
+-- the points of the customers of the stores the operator may see (loja_usuario)
+SELECT [Tipo], [Nome Cliente], [Código Cliente], [Loja], [Telefone], [Pontos], [Pontos Acumulados]
+FROM [Clientes]
+WHERE ISNULL([Deletado], 0) = 0 AND [Loja] IN (SELECT [loja] FROM [loja_usuario] WHERE [usuario] = @CodigoOperador)
+ORDER BY [Nome Cliente]
+GO
+CREATE PROCEDURE [Proc_Rel_62_TotalRefeicao]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- the meals (products, not their parts) sold on account to each customer company, by store;
+-- @SelecaoLojas: the screen's store condition on P (e.g. (P.Loja = 1 OR P.Loja = 2))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT L.[Nome Loja], C.[Nome Empresa], P.[Código Produto], P.[Nome Produto], SUM(P.[Quantidade]) AS [Quantidade]
+FROM [Produto] P INNER JOIN [Clientes] C ON P.[Código Cliente] = C.[Código Cliente] AND P.[Loja Cliente] = C.[Loja]
+LEFT OUTER JOIN [Lojas] L ON P.[Loja] = L.[Código Loja]
+WHERE P.[Data/Hora Venda] >= @Inicio AND P.[Data/Hora Venda] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N' AND ISNULL(P.[Composição], 0) = 0
+GROUP BY L.[Nome Loja], C.[Nome Empresa], P.[Código Produto], P.[Nome Produto]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO
