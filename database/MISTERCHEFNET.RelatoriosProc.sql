@@ -34,3 +34,34 @@ WHERE P.[Data/Hora Venda] >= @Inicio AND P.[Data/Hora Venda] <= @Fim AND ' + ISN
 GROUP BY L.[Nome Loja], C.[Nome Empresa], P.[Código Produto], P.[Nome Produto]'
 EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
 GO
+CREATE PROCEDURE [Proc_Rel_8_TaxaFranquia]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- each chosen store's sales of the period (products, not their parts) and its franchise and advertising fees;
+-- @SelecaoLojas: the screen's store condition on C (e.g. (C.[Loja] = 1 OR C.[Loja] = 2))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT C.[Loja], L.[Nome Loja], L.[Cidade], L.[Estado],
+(SELECT SUM(P1.[Quantidade] * P1.[Preço]) FROM [Produto] P1 WHERE P1.[Loja] = C.[Loja] AND P1.[Data Caixa] >= @Inicio AND P1.[Data Caixa] <= @Fim AND ISNULL(P1.[Composição], 0) = 0) AS [Total Vendido],
+CAST(ISNULL(NULLIF(L.[Taxa Franquia], ''''), ''0'') AS decimal(18,4)) AS [Taxa Franquia], CAST(ISNULL(NULLIF(L.[Taxa Propaganda], ''''), ''0'') AS decimal(18,4)) AS [Taxa Propaganda],
+CAST(ISNULL(NULLIF(L.[Taxa Franquia], ''''), ''0'') AS decimal(18,4)) + CAST(ISNULL(NULLIF(L.[Taxa Propaganda], ''''), ''0'') AS decimal(18,4)) AS [Total Taxas]
+FROM [Produto] C INNER JOIN [Lojas] L ON C.[Loja] = L.[Código Loja]
+WHERE C.[Data Caixa] >= @Inicio AND C.[Data Caixa] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N' AND ISNULL(C.[Composição], 0) = 0
+GROUP BY C.[Loja], L.[Nome Loja], L.[Cidade], L.[Estado], L.[Taxa Franquia], L.[Taxa Propaganda]
+ORDER BY L.[Nome Loja]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO
+CREATE PROCEDURE [Proc_Rel_34_PontoFranquia]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- the points given to the chosen franchise stores in the period; @SelecaoLojas: the screen's store condition on C (e.g. (C.[Código Loja] = 1))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT C.[Código Loja], L.[Nome Loja], L.[Cidade], L.[Estado], C.[Data Lançamento], C.[Data Pontuação], C.[Nome Motivo], C.[Quantidade Ponto]
+FROM [Pontos Franquia] C LEFT OUTER JOIN [Lojas] L ON C.[Código Loja] = L.[Código Loja]
+WHERE C.[Data Pontuação] >= @Inicio AND C.[Data Pontuação] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+ORDER BY L.[Nome Loja], C.[Data Pontuação]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO

@@ -5130,6 +5130,11 @@ CREATE TABLE [Pontos Franquia] (
 [Código Loja] int NULL,
 [Data Pontuação] datetime NULL,
 [Contador] int IDENTITY(1,1) NOT NULL,
+[Data Lançamento] datetime NULL,
+[Operador] varchar(100) NULL,
+[Código Motivo] int NULL,
+[Nome Motivo] varchar(100) NULL,
+[Quantidade Ponto] decimal(18,4) NULL,
 CONSTRAINT [PK_Pontos Franquia] PRIMARY KEY ([Contador])
 )
 GO
@@ -12648,15 +12653,16 @@ AS
 INSERT INTO [Poduto Marketing] ([Codigo], [Numero Dia], [Loja]) VALUES (@Codigo, @Numero_Dia, @Loja)
 GO
 CREATE PROCEDURE [Pontos_Franquia_Inserir_Registro]
-@p1 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@DataLancamento datetime = NULL,
+@Operador varchar(255) = NULL,
 @Código_Loja int = NULL,
-@Data datetime = NULL,
-@CodigoMotivo decimal(18,4) = NULL,
+@DataPontuacao datetime = NULL,
+@CodigoMotivo int = NULL,
 @NomeMotivo varchar(255) = NULL,
 @QtdePontos decimal(18,4) = NULL
 AS
-INSERT INTO [Pontos Franquia] ([Código Loja]) VALUES (@Código_Loja)
+INSERT INTO [Pontos Franquia] ([Data Lançamento], [Operador], [Código Loja], [Data Pontuação], [Código Motivo], [Nome Motivo], [Quantidade Ponto])
+VALUES (@DataLancamento, @Operador, @Código_Loja, @DataPontuacao, @CodigoMotivo, @NomeMotivo, @QtdePontos)
 GO
 CREATE PROCEDURE [Portaria_Update_Produto]
 @Mesa decimal(18,4) = NULL,
