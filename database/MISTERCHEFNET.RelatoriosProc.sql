@@ -65,3 +65,38 @@ WHERE C.[Data Pontuação] >= @Inicio AND C.[Data Pontuação] <= @Fim AND ' + I
 ORDER BY L.[Nome Loja], C.[Data Pontuação]'
 EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
 GO
+CREATE PROCEDURE [Proc_Rel_36_TempoEntrega]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- the average delivery times (total, trip, preparation, agreed) by the customers' district, of the delivered orders of the period;
+-- @SelecaoLojas: the screen's store condition on Comissões (e.g. (Comissões.[Loja] = 1))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT Clientes.[Bairro] AS [Bairro],
+AVG(Comissões.[Tempo Total Entrega]) AS [Entrega Total], AVG(Comissões.[Tempo Entrega]) AS [Entrega Viagem],
+AVG(Comissões.[Tempo Entrega] - Comissões.[Tempo Preparo]) AS [Viagem Ida], AVG(Comissões.[Tempo Total Entrega] - Comissões.[Tempo Preparo]) AS [Viagem Ida/Volta],
+AVG(Comissões.[Tempo Preparo]) AS [Preparo], AVG(Comissões.[Tempo Combinado]) AS [Combinado], AVG(Comissões.[Tempo Entrega] - Comissões.[Tempo Combinado]) AS [Diferença Real]
+FROM [Comissões] INNER JOIN [Clientes] ON Comissões.[Código Cliente] = Clientes.[Código Cliente] AND Comissões.[Loja] = Clientes.[Loja]
+WHERE ISNULL(Comissões.[Repique], 0) = 0 AND ISNULL(Comissões.[Retirada Balcão], 0) = 0 AND Comissões.[Tempo Entrega] > 0
+AND Comissões.[Data Caixa] >= @Inicio AND Comissões.[Data Caixa] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+GROUP BY Clientes.[Bairro]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO
+CREATE PROCEDURE [Proc_Rel_72_ReducaoZ]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@ApenasManual bit = 0,
+@ApenasNaoManual bit = 0,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- the Z readings of the fiscal books in the period, only those typed by hand or only the others;
+-- @SelecaoLojas: the screen's store condition (e.g. (Loja = 1 OR Loja = 2))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT [Loja], [Data Movimento], [Nº ECF Estabelecimento], [Nº Serie ECF], [Data Operação], [Operador], [Manual], [Contador Z Final] AS [Contador z Final]
+FROM [Livros Fiscais]
+WHERE [Data Movimento] >= @Inicio AND [Data Movimento] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+AND (@SoManual = 0 OR [Manual] = 1) AND (@SoNaoManual = 0 OR ISNULL([Manual], 0) = 0)
+ORDER BY [Loja], [Data Movimento], [Nº ECF Estabelecimento], [Nº Serie ECF], [Data Operação], [Operador], [Manual], [Contador Z Final]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime, @SoManual bit, @SoNaoManual bit', @DataInicio, @DataFim, @ApenasManual, @ApenasNaoManual
+GO

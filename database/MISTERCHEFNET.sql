@@ -3701,7 +3701,9 @@ CREATE TABLE [Livros Fiscais] (
 [ECF] varchar(100) NULL,
 [Loja] int NULL,
 [Contador Z Final] int NULL,
-CONSTRAINT [PK_Livros Fiscais] PRIMARY KEY ([Contador])
+CONSTRAINT [PK_Livros Fiscais] PRIMARY KEY ([Contador]),
+[Operador] varchar(100) NULL,
+[Manual] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Livros Fiscais Local] (
@@ -11247,7 +11249,7 @@ CREATE PROCEDURE [LivrosFiscais_Insert]
 @p61 bit = NULL,
 @ModoSistema bit = NULL
 AS
-INSERT INTO [Livros Fiscais] ([Nº Serie ECF], [EmitirLeituraMensal], [Loja], [Nº Caixa]) VALUES (@Nº_Serie_ECF, @EmitirLeituraMensal, @Loja, @Nº_Caixa)
+INSERT INTO [Livros Fiscais] ([Nº Serie ECF], [EmitirLeituraMensal], [Loja], [Nº Caixa], [Operador], [Manual]) VALUES (@Nº_Serie_ECF, @EmitirLeituraMensal, @Loja, @Nº_Caixa, @Operador, @Manual)
 GO
 CREATE PROCEDURE [Lojas_Carrega_Grade]
 AS
