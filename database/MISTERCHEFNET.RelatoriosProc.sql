@@ -100,3 +100,19 @@ AND (@SoManual = 0 OR [Manual] = 1) AND (@SoNaoManual = 0 OR ISNULL([Manual], 0)
 ORDER BY [Loja], [Data Movimento], [Nº ECF Estabelecimento], [Nº Serie ECF], [Data Operação], [Operador], [Manual], [Contador Z Final]'
 EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime, @SoManual bit, @SoNaoManual bit', @DataInicio, @DataFim, @ApenasManual, @ApenasNaoManual
 GO
+CREATE PROCEDURE [Proc_Rel_52_ChequeRecebido]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@PorDataCaixa bit = 1,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- the cheques the tills received, by the till's day (@PorDataCaixa 1) or by due date (0);
+-- @SelecaoLojas: the screen's store condition (e.g. (Loja = 1))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT [Loja], [Data Caixa], [Período], [Nº Caixa], [Nº Cupom], [Valor Total], [Data Vencimento], [Nº Banco], [Nº Cheque], [Telefone], [Nome Cheque], [RG]
+FROM [Caixa]
+WHERE [Tipo Pagamento] = ''CHEQUE'' AND ((@PorCaixa = 1 AND [Data Caixa] >= @Inicio AND [Data Caixa] <= @Fim) OR (@PorCaixa = 0 AND [Data Vencimento] >= @Inicio AND [Data Vencimento] <= @Fim))
+AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+ORDER BY [Data Caixa]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime, @PorCaixa bit', @DataInicio, @DataFim, @PorDataCaixa
+GO
