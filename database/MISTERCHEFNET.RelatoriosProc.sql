@@ -116,3 +116,33 @@ AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
 ORDER BY [Data Caixa]'
 EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime, @PorCaixa bit', @DataInicio, @DataFim, @PorDataCaixa
 GO
+CREATE PROCEDURE [Proc_Rel_29_ConsumoClientes]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@CodigoProduto float = NULL,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- what each customer consumed in the period (of one product, or of all with @CodigoProduto empty or 0);
+-- @SelecaoLojas: the screen's store condition on C (e.g. (C.Loja = 1))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT C.[Código Cliente], C.[Loja Cliente], SUM(C.[Quantidade] * C.[Preço]) AS [Valor], Clientes.[Nome Cliente], Clientes.[Telefone], Clientes.[Última Visita], Clientes.[Pontos], Clientes.[Bairro], Clientes.[Visitas], Clientes.[Tipo]
+FROM [Produto] C LEFT OUTER JOIN [Clientes] ON C.[Código Cliente] = Clientes.[Código Cliente] AND C.[Loja Cliente] = Clientes.[Loja]
+WHERE C.[Data Caixa] >= @Inicio AND C.[Data Caixa] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+AND (ISNULL(@Produto, 0) = 0 OR C.[Código Produto] = @Produto)
+GROUP BY C.[Código Cliente], Clientes.[Nome Cliente], Clientes.[Telefone], Clientes.[Última Visita], Clientes.[Pontos], Clientes.[Visitas], C.[Loja Cliente], Clientes.[Tipo], Clientes.[Bairro]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime, @Produto float', @DataInicio, @DataFim, @CodigoProduto
+GO
+CREATE PROCEDURE [Proc_Rel_33_ConsumoCliente]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@CodigoProduto float = NULL,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- who consumed one product in the period, how much and for what value; @SelecaoLojas: the screen's store condition on C
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT Clientes.[Tipo], C.[Código Cliente], Clientes.[Nome Cliente], Clientes.[Telefone], C.[Loja Cliente], SUM(C.[Quantidade]) AS [Quantidade], SUM(C.[Quantidade] * C.[Preço]) AS [Valor], Clientes.[Bairro]
+FROM [Produto] C LEFT OUTER JOIN [Clientes] ON C.[Código Cliente] = Clientes.[Código Cliente] AND C.[Loja Cliente] = Clientes.[Loja]
+WHERE C.[Data Caixa] >= @Inicio AND C.[Data Caixa] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N' AND C.[Código Produto] = @Produto
+GROUP BY C.[Código Cliente], Clientes.[Nome Cliente], Clientes.[Telefone], C.[Loja Cliente], Clientes.[Tipo], Clientes.[Bairro]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime, @Produto float', @DataInicio, @DataFim, @CodigoProduto
+GO
