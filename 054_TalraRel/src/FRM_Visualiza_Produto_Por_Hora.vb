@@ -67,6 +67,52 @@ Partial Public Class FRM_Visualiza_Produto_Por_Hora
     Friend WithEvents lblExibir As DevExpress.XtraEditors.LabelControl
     Friend WithEvents lblRodape As DevExpress.XtraEditors.LabelControl
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' As the products-sold screen: nothing loads here, Timer1 loads the grid once the form shows.
+    ''' </summary>
+    Private Sub FRM_Visualiza_Produto_Por_Hora_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            cboTodos.SelectedIndex = 1
+            lblAguarde.Visible = True
+            Timer1.Enabled = True
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Loads the products sold per hour (quantity or value, per register or not, received only or
+    ''' all) and shows the hours that sold.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Try
+            Timer1.Enabled = False
+            Me.Cursor = Cursors.WaitCursor
+            Dim tabela As New DataTable
+            Using cn As New SqlClient.SqlConnection(Config.ConexaoDadosLocal), cmd As New SqlClient.SqlCommand("Visualiza_Produto_Por_Hora_Select", cn)
+                cmd.CommandType = CommandType.StoredProcedure
+                cmd.Parameters.AddWithValue("@Loja", CInt(Val(ClasseFuncoesGerais.ConfigLoja)))
+                cmd.Parameters.AddWithValue("@Valor", Not chkValorQuantidade.Checked)
+                cmd.Parameters.AddWithValue("@PorCaixa", chkCaixa.Checked)
+                cmd.Parameters.AddWithValue("@Todos", cboTodos.SelectedIndex = 0)
+                Using da As New SqlClient.SqlDataAdapter(cmd)
+                    da.Fill(tabela)
+                End Using
+            End Using
+            GridControl1.DataSource = tabela
+            ColCaixa.Visible = chkCaixa.Checked
+            FrmEsconde()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
+        Finally
+            lblAguarde.Visible = False
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+
 #Region " Funções Impressão "
     '=============================================================================
 
@@ -307,7 +353,7 @@ Partial Public Class FRM_Visualiza_Produto_Por_Hora
     ''' <summary>
     ''' Both states of the box enable Timer1, so any change of the value/quantity choice starts it.
     ''' </summary>
-    Private Sub chkValorQuantidade_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkValorQuantidade_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkValorQuantidade.CheckedChanged
         Try
             If chkValorQuantidade.Checked = True Then
                 Timer1.Enabled = True
@@ -318,7 +364,7 @@ Partial Public Class FRM_Visualiza_Produto_Por_Hora
         End Try
     End Sub
 
-    Private Sub cboTodos_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboTodos_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboTodos.SelectedIndexChanged
         Try
 
             If cboTodos.Text = "Todos" Then
@@ -333,7 +379,7 @@ Partial Public Class FRM_Visualiza_Produto_Por_Hora
         End Try
     End Sub
 
-    Private Sub chkCaixa_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkCaixa_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCaixa.CheckedChanged
         Try
             Timer1.Enabled = True
         Catch ex As Exception
@@ -524,14 +570,14 @@ Partial Public Class FRM_Visualiza_Produto_Por_Hora
         End Try
     End Function
 
-    Private Sub btnFim_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnFim_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnFim.ItemClick
         Try
             Call FechaTela()
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub btnMenuImprime_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnMenuImprime_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuImprime.ItemClick
         Try
             ' The report is always printed for the "CAIXA" production point with this fixed INI
             ' path and the configured terminal number.

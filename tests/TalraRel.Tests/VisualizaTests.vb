@@ -1,0 +1,61 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The cashier's views (J-054-89..92): what the registers sold, shown from the rows the test seeds.
+''' </summary>
+Public Class VisualizaTests
+    Implements IDisposable
+
+    Public Sub New()
+        Ambiente.Prepara()
+        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"}))
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Licenca_Office = True
+        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
+        Config.ConfigUsuarioCodigo = "1"
+        Limpa()
+        ' a product sold at 14:20 on register 7
+        Ambiente.Consulta("INSERT INTO [Produto Local] ([Código Produto], [Nome Produto], [Preço], [Quantidade], [Nº Caixa], [Loja], [Composição], [Grupo], [Subgrupo], [Data/Hora Venda]) VALUES (999001, 'TESTE HORA', 2.5, 3, 7, 1, 0, 'TESTE', 'TESTE', '2026-12-15 14:20:00')")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Licenca_Office = False
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Produto Local] WHERE [Código Produto] = 999001")
+    End Sub
+
+    ' J-054-90: the products sold by hour show the seeded sale under its hour only
+    <Fact>
+    Public Sub ProdutoPorHoraMostraAHoraDaVenda()
+        Dim colunas As List(Of String) = Nothing
+        Dim quantidade As Object = Nothing
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each tela In Application.OpenForms.OfType(Of FRM_Visualiza_Produto_Por_Hora)().ToList()
+                                         Dim grade = CType(Membro(tela, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                                         If grade.DataRowCount = 0 Then Continue For
+                                         Dim linha = Enumerable.Range(0, grade.DataRowCount).First(Function(i) CStr(grade.GetRowCellValue(i, "Nome Produto")) = "TESTE HORA")
+                                         quantidade = grade.GetRowCellValue(linha, "14")
+                                         colunas = grade.Columns.Cast(Of DevExpress.XtraGrid.Columns.GridColumn)().Where(Function(c) c.Visible AndAlso c.FieldName.Length = 2).Select(Function(c) c.FieldName).ToList()
+                                         relogio.Stop()
+                                         tela.Close()
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Assert.True(TelaVisualizaProdutoHora(False))
+        relogio.Dispose()
+        Assert.Equal(3D, CDec(quantidade))
+        Assert.Contains("14", colunas)
+        Assert.DoesNotContain("13", colunas)
+    End Sub
+
+    Private Shared Function Membro(ByVal o As Object, ByVal nome As String) As Object
+        Return o.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
+    End Function
+
+End Class
