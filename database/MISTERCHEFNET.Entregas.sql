@@ -44,3 +44,36 @@ WHERE @Todos = 1) X
 GROUP BY X.[Caixa], X.[Grupo], X.[Subgrupo], X.[Código Produto], X.[Nome Produto]
 ORDER BY X.[Caixa], X.[Grupo], X.[Subgrupo], X.[Nome Produto]
 GO
+CREATE PROCEDURE [Mapa_Entrega_Pedidos_Novo]
+@Loja int = NULL,
+@Cliente int = 0,
+@EntregaProgramada bit = 0,
+@Filtro varchar(500) = ''
+AS
+-- the delivery orders still open in [Movimentação] (one row per order, with its customer), for
+-- one customer when @Cliente is not 0; with @EntregaProgramada 1 the scheduled ones, narrowed by
+-- the map filter's clause (@Filtro, "And ..." on M. and C.)
+DECLARE @SQL varchar(4000)
+SET @SQL = 'SELECT CAST(M.[Nº Cupom Entrega] AS varchar(20)) AS [Pedido], MAX(ISNULL(C.[Nome Cliente], M.[Nome Cliente])) AS [Nome], MAX(ISNULL(C.[Telefone], M.[telefone])) AS [Telefone], '
+ + 'MAX(C.[Bairro]) AS [Bairro], MAX(C.[Endereço]) AS [Endereco], MIN(M.[Data/Hora]) AS [Hora], MAX(ISNULL(M.[Horario Previsto], M.[Data/Hora])) AS [Previsao], '
+ + 'DATEDIFF(minute, MIN(M.[Data/Hora]), GETDATE()) AS [Minutos], CASE WHEN MAX(M.[Nome Funcionário]) IS NULL THEN NULL ELSE MAX(M.[Hora]) END AS [Saida], '
+ + 'MAX(M.[Nome Funcionário]) AS [Entregador], MAX(M.[Operador]) AS [Operador], ' + CAST(ISNULL(@Loja, 0) AS varchar(10)) + ' AS [Loja], MAX(M.[CodigoExterno]) AS [CodigoExterno], '
+ + 'MAX(CAST(ISNULL(M.[Retirada Balcão], 0) AS int)) AS [RetiradaBalcao], MAX(C.[NomeIntegracao]) AS [NomeIntegracao], MAX(M.[PagoOnline]) AS [PagoOnline], '
+ + 'SUM(M.[Quantidade] * M.[Preço]) AS [Valor], MAX(M.[Código Cliente]) AS [Código Cliente] '
+ + 'FROM [Movimentação] M LEFT JOIN [Clientes] C ON C.[Código Cliente] = M.[Código Cliente] AND C.[Loja] = ' + CAST(ISNULL(@Loja, 0) AS varchar(10)) + ' '
+ + 'WHERE M.[Nº Cupom Entrega] IS NOT NULL AND ISNULL(M.[Encerrado], 0) = 0 AND ISNULL(M.[loja], ' + CAST(ISNULL(@Loja, 0) AS varchar(10)) + ') = ' + CAST(ISNULL(@Loja, 0) AS varchar(10)) + ' '
+IF ISNULL(@Cliente, 0) <> 0
+SET @SQL = @SQL + 'And M.[Código Cliente] = ' + CAST(@Cliente AS varchar(10)) + ' '
+IF @EntregaProgramada = 1
+SET @SQL = @SQL + 'And M.[Nº Entrega Programada] IS NOT NULL ' + ISNULL(@Filtro, '') + ' '
+SET @SQL = @SQL + 'GROUP BY M.[Nº Cupom Entrega] ORDER BY M.[Nº Cupom Entrega]'
+EXEC(@SQL)
+GO
+CREATE PROCEDURE [Mapa_Entrega_Produtos_Novo]
+@Pedido int = NULL
+AS
+-- the items of one open delivery order
+SELECT [Código Produto] AS [Codigo], [Nome Produto] AS [Produto], [Quantidade], ([Quantidade] * [Preço]) AS [Valor], [Observação] AS [Observacao], [Contador Inteiros] AS [Item]
+FROM [Movimentação] WHERE [Nº Cupom Entrega] = @Pedido AND ISNULL([Encerrado], 0) = 0
+ORDER BY [Contador Inteiros]
+GO

@@ -62,6 +62,17 @@ namespace DevExpress.XtraEditors
         public ToolTipIconType ToolTipIconType { get; set; }
         public IStyleController StyleController { get; set; }
         public System.Drawing.Drawing2D.DashStyle LineStyle { get; set; }
+        BorderStyles border = BorderStyles.Default;
+        public new BorderStyles BorderStyle
+        {
+            get => border;
+            set
+            {
+                border = value;
+                base.BorderStyle = value == BorderStyles.NoBorder || value == BorderStyles.Default ? System.Windows.Forms.BorderStyle.None
+                    : value == BorderStyles.Style3D ? System.Windows.Forms.BorderStyle.Fixed3D : System.Windows.Forms.BorderStyle.FixedSingle;
+            }
+        }
         public LabelAutoSizeMode AutoSizeMode
         {
             get => sizeMode;
