@@ -77,3 +77,13 @@ SELECT [Código Produto] AS [Codigo], [Nome Produto] AS [Produto], [Quantidade],
 FROM [Movimentação] WHERE [Nº Cupom Entrega] = @Pedido AND ISNULL([Encerrado], 0) = 0
 ORDER BY [Contador Inteiros]
 GO
+CREATE PROCEDURE [Numero_Cupom_Zerado_Inserir]
+@Data datetime = NULL,
+@Caixa int = NULL,
+@Operador varchar(100) = NULL,
+@Cupom int = NULL,
+@Zerado bit = 0
+AS
+-- the day's receipt-number reading (or reset) of a register, as the opening records it
+INSERT INTO [Nº Cupons Zerados] ([Data Zeramento], [Nº Caixa], [Operador], [Nº Cupom], [Zerado]) VALUES (@Data, @Caixa, @Operador, @Cupom, @Zerado)
+GO

@@ -4453,7 +4453,11 @@ CREATE TABLE [Nº Cupom Atual] (
 )
 GO
 CREATE TABLE [Nº Cupons Zerados] (
-[Data Zeramento] datetime NULL
+[Data Zeramento] datetime NULL,
+[Nº Caixa] int NULL,
+[Operador] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Zerado] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Nº NFe Atual] (
@@ -6276,9 +6280,12 @@ AS
 INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa], [Nome Caixa]) VALUES (@Abertura, @Troco, @Operador, @Periodo, @Nº_Caixa, @NomePC)
 GO
 CREATE PROCEDURE [Abertura_Caixa_Seleciona_Saldo]
-@CaixaNumero decimal(18,4) = NULL
+@CaixaNumero decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Abertura Caixa]
+-- the float still in the register: its openings not yet closed
+SELECT ISNULL(SUM([Troco]), 0) AS [Saldo Fechamento] FROM [Abertura Caixa]
+WHERE [Nº Caixa] = @CaixaNumero AND [Data/Hora Fechamento] IS NULL AND (@Loja IS NULL OR ISNULL([Loja], @Loja) = @Loja)
 GO
 CREATE PROCEDURE [Adicional_Insert]
 @Código_Produto float = NULL,

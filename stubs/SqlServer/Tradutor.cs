@@ -135,7 +135,10 @@ class Tradutor : TSqlFragmentVisitor
     public override void Visit(QuerySpecification q)
     {
         for (int i = 0; i < q.SelectElements.Count; i++)
-            if (q.SelectElements[i] is SelectScalarExpression s && s.ColumnName == null && s.Expression is not ColumnReferenceExpression)
+            if (q.SelectElements[i] is SelectScalarExpression { ColumnName: null, Expression: ParenthesisExpression { Expression: ColumnReferenceExpression c } } sp)
+                // SQL Server names a column in parentheses, e.g. TOP 1(C.[Nº Cupom]), after the column
+                Regra(sp, () => T(sp.Expression) + " AS " + Q(c.MultiPartIdentifier.Identifiers[^1].Value));
+            else if (q.SelectElements[i] is SelectScalarExpression s && s.ColumnName == null && s.Expression is not ColumnReferenceExpression)
             {
                 int n = i; Forcar("__sem_nome" + n, s.Expression);
                 Regra(s, () => T(s.Expression) + " AS " + Q("__sem_nome" + n));

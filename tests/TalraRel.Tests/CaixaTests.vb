@@ -1,0 +1,78 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The register (J-054-83..88): opened with a float, a cash drop, closed; its rows in [Abertura
+''' Caixa], [Sangrias] and [Fechamento de Caixa].
+''' </summary>
+Public Class CaixaTests
+    Implements IDisposable
+
+    Public Sub New()
+        Ambiente.Prepara()
+        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"}))
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Licenca_Office = True
+        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
+        Config.CaixaNumero = "9"
+        Config.ConfigUsuarioNome = "ADMINISTRADOR"
+        Config.ConfigUsuarioNomeProvisorio = "ADMINISTRADOR"
+        Limpa()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Licenca_Office = False
+        Config.CaixaNumero = "1"
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Abertura Controle]; DELETE FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Nº Cupons Zerados] WHERE [Nº Caixa] = 9")
+    End Sub
+
+    ' J-054-83: the register opens with the float typed on its screen
+    <Fact>
+    Public Sub AberturaGravaTroco()
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each tela In Application.OpenForms.OfType(Of FRM_Abertura_Caixa)().Where(Function(f) f.Visible).ToList()
+                                         relogio.Stop()
+                                         tela.txtTroco.Text = "150,00"
+                                         tela.FinalizaAbertura(True)
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Dim aberto As Boolean
+        Dim mensagens = Respondendo(Sub() aberto = TelaAbreCaixa())
+        relogio.Dispose()
+        Assert.True(aberto, String.Join(" / ", mensagens))
+        Dim linhas = Ambiente.Consulta("SELECT [Troco], [Operador Abertura] FROM [Abertura Caixa] WHERE [Nº Caixa] = 9")
+        Assert.Equal(1, linhas.Rows.Count)
+        Assert.Equal(150D, CDec(linhas.Rows(0)("Troco")))
+    End Sub
+
+    ' runs acao, answering each message box with its default button (the screens stay open)
+    Private Shared Function Respondendo(ByVal acao As Action) As List(Of String)
+        Dim textos As New List(Of String)
+        Dim fechador As New Timer With {.Interval = 300}
+        AddHandler fechador.Tick, Sub()
+                                      For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                          textos.Add(String.Join("|", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
+                                          f.Close()
+                                      Next
+                                  End Sub
+        fechador.Start()
+        Try
+            acao()
+        Finally
+            fechador.Dispose()
+        End Try
+        Return textos
+    End Function
+
+    Private Shared Function Membro(ByVal o As Object, ByVal nome As String) As Object
+        Return o.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
+    End Function
+
+End Class
