@@ -87,3 +87,10 @@ AS
 -- the day's receipt-number reading (or reset) of a register, as the opening records it
 INSERT INTO [Nº Cupons Zerados] ([Data Zeramento], [Nº Caixa], [Operador], [Nº Cupom], [Zerado]) VALUES (@Data, @Caixa, @Operador, @Cupom, @Zerado)
 GO
+CREATE PROCEDURE [Sangria_Verifica_Saldo]
+AS
+-- the cash in the register: the float of its open opening, plus cash received, less the drops
+SELECT ISNULL((SELECT SUM([Troco]) FROM [Abertura Caixa] WHERE [Data/Hora Fechamento] IS NULL), 0)
+ + ISNULL((SELECT SUM(CASE WHEN [Tipo Pagamento] = 'DINHEIRO' THEN [Valor Líquido] WHEN [Tipo Pagamento] = 'SANGRIA DINHEIRO' THEN -[Valor Líquido] ELSE 0 END) FROM [Recebimentos]
+   WHERE [Data] >= (SELECT MIN([Data/Hora Abertura]) FROM [Abertura Caixa] WHERE [Data/Hora Fechamento] IS NULL)), 0) AS [Saldo Caixa]
+GO

@@ -4142,6 +4142,7 @@ CREATE TABLE [Movimentação] (
 [nomeCliente] varchar(100) NULL,
 [Gerado] decimal(18,4) NULL,
 [CooConferenciaConta] decimal(18,4) NULL,
+[NumeroSerieECFConferenciaConta] varchar(50) NULL,
 [Data/Hora] datetime NULL,
 [telefone] varchar(20) NULL,
 [Nº NFD] int NULL,
@@ -13132,11 +13133,7 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @Repique bit = NULL,
 @ChequeRG2 varchar(255) = NULL,
 @PagtoPendura bit = NULL,
-@null varchar(255) = NULL,
-@COO varchar(255) = NULL,
-@Nothing decimal(18,4) = NULL,
-@COO2 decimal(18,4) = NULL,
-@Nothing2 decimal(18,4) = NULL,
+@COO decimal(18,4) = NULL,
 @CodigoCliente decimal(18,4) = NULL,
 @VariosCartoes bit = NULL,
 @arzCRE bit = NULL,
@@ -13154,19 +13151,11 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @expLive bit = NULL,
 @NomeTelaBalcao varchar(255) = NULL,
 @GuidNfe varchar(255) = NULL,
-@NULL2 varchar(255) = NULL,
 @Data datetime = NULL,
-@CooConferenciaConta varchar(255) = NULL,
-@p56 varchar(255) = NULL,
-@Config_Perifericos_Serie_ECF varchar(255) = NULL,
+@CooConferenciaConta decimal(18,4) = NULL,
 @SerieFiscal varchar(255) = NULL,
 @NumeroSerieECFConferenciaConta varchar(255) = NULL,
-@NULL3 varchar(255) = NULL,
-@NULL4 varchar(255) = NULL,
-@Config_Perifericos_Serie_ECF2 varchar(255) = NULL,
-@NULL5 varchar(255) = NULL,
-@p64 bit = NULL,
-@p65 bit = NULL,
+@VendaNFCe bit = NULL,
 @GuidVenda varchar(255) = NULL,
 @CodigoIntegracao decimal(18,4) = NULL,
 @CodigoExterno varchar(255) = NULL,
@@ -13174,7 +13163,8 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @VendaSAT bit = NULL,
 @chaveCFe varchar(255) = NULL
 AS
-INSERT INTO [Recebimentos] ([Valor Líquido], [Tipo Pagamento], [Compensado], [Operador], [Loja], [Cartão], [Ticket], [Data Caixa], [Data]) VALUES (@Valor_Líquido, @Tipo_Pagamento, @Compensado, @Operador, @Loja, @Cartão, @Ticket, @Data_Caixa, @Data)
+-- one argument per value CaixaInsertPagamento sends, in its order
+INSERT INTO [Recebimentos] ([Data Operacao], [Valor Líquido], [Valor Total], [Tipo Pagamento], [Data Vencimento], [Compensado], [Operador], [Período], [Loja], [Cartão], [Ticket], [Nº Caixa], [Data Caixa], [Data]) VALUES (@DayHour, @Valor_Líquido, @ValorBruto, @Tipo_Pagamento, @VencimentoDay, @Compensado, @Operador, @ConfigPeriodo, @Loja, @Cartão, @Ticket, @CaixaNumero, @Data_Caixa, ISNULL(@Data, @DayHour))
 GO
 CREATE PROCEDURE [Recebimento_Inserir_Composicoes]
 @Código_Produto float = NULL,

@@ -28,7 +28,7 @@ Public Class CaixaTests
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Abertura Controle]; DELETE FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Nº Cupons Zerados] WHERE [Nº Caixa] = 9")
+        Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Abertura Controle]; DELETE FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Nº Cupons Zerados] WHERE [Nº Caixa] = 9; DELETE FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA'")
     End Sub
 
     ' J-054-83: the register opens with the float typed on its screen
@@ -50,6 +50,29 @@ Public Class CaixaTests
         Dim linhas = Ambiente.Consulta("SELECT [Troco], [Operador Abertura] FROM [Abertura Caixa] WHERE [Nº Caixa] = 9")
         Assert.Equal(1, linhas.Rows.Count)
         Assert.Equal(150D, CDec(linhas.Rows(0)("Troco")))
+    End Sub
+
+    ' J-054-85: a cash drop asks its reason and is recorded as the register's payment "SANGRIA DINHEIRO"
+    <Fact>
+    Public Sub SangriaGravaComMotivo()
+        Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE CAIXA', '1', 9)")
+        Config.ConfigUsuarioNomeProvisorio = "TESTE CAIXA"
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each tela In Application.OpenForms.OfType(Of FRM_Motivo_Padrao)().Where(Function(f) f.Visible).ToList()
+                                         relogio.Stop()
+                                         CType(Membro(tela, "txtMotivo"), Control).Text = "TESTE SANGRIA"
+                                         GetType(FRM_Motivo_Padrao).GetMethod("EnterInput", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, Nothing)
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Dim feita As Boolean
+        Dim mensagens = Respondendo(Sub() feita = CaixaRealizaSangria(Config.ConexaoDadosLocal, Config.ConexaoDados, "40,00", "Balcão", True, "DINHEIRO", False, ""))
+        relogio.Dispose()
+        Assert.True(feita, String.Join(" / ", mensagens))
+        Dim linhas = Ambiente.Consulta("SELECT [Valor Líquido] FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA' AND [Tipo Pagamento] = 'SANGRIA DINHEIRO'")
+        Assert.Equal(1, linhas.Rows.Count)
+        Assert.Equal(40D, CDec(linhas.Rows(0)(0)))
     End Sub
 
     ' runs acao, answering each message box with its default button (the screens stay open)
