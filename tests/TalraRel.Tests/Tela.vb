@@ -1,0 +1,80 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+
+''' <summary>
+''' Opens a register as its menu item does (the FuncoesDados opener, which shows it modal) and
+''' drives it from the message loop: the steps run once the screen is up, each message box it
+''' shows is answered with its default button and its text kept, and the screen is closed after
+''' the steps. Mono fires no timer again while its Tick runs, so the boxes have a timer of their own.
+''' </summary>
+Public Module Tela
+    Public Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+
+    ''' <summary>Operator 1 (all rights) in store 1, as a passed licence check leaves the back office.</summary>
+    Public Sub Retaguarda()
+        Ambiente.Prepara()
+        Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"})
+        ComCLS.ConfiguracaoMrCHEF(True, False)
+        Licenca_Office = True
+        Config.ConfigUsuarioCodigo = "1"
+        Config.ConfigUsuarioNome = "ADMINISTRADOR"
+        ClasseFuncoesGerais.ConfigLoja = "1"
+    End Sub
+
+    Public Function Abre(Of T As Form)(ByVal abrir As Action, ByVal passos As Action(Of T)) As List(Of String)
+        Dim mensagens As New List(Of String)
+        Dim conduzida As Boolean = False
+        Dim limite = Date.Now.AddSeconds(60)
+        Dim caixas As New Timer With {.Interval = 150}
+        AddHandler caixas.Tick, Sub()
+                                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                        ' the default button, as Enter answers it
+                                        Dim botoes = CType(Membro(f, "buttons"), Button())
+                                        Dim padrao = CInt(Membro(f, "msgbox_default")) \ 256
+                                        mensagens.Add(CStr(Membro(f, "msgbox_text")))
+                                        If botoes IsNot Nothing AndAlso padrao < botoes.Length AndAlso botoes(padrao) IsNot Nothing Then botoes(padrao).PerformClick() Else f.Close()
+                                    Next
+                                    ' a screen that hangs fails its test instead of the run
+                                    If Date.Now > limite Then
+                                        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                            f.Close()
+                                        Next
+                                    End If
+                                End Sub
+        Dim relogio As New Timer With {.Interval = 200}
+        AddHandler relogio.Tick, Sub()
+                                     If conduzida Then Return
+                                     Dim tela = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                     If tela Is Nothing OrElse Not tela.Visible Then Return
+                                     conduzida = True
+                                     relogio.Stop()
+                                     Try
+                                         passos(tela)
+                                     Finally
+                                         tela.Close()
+                                     End Try
+                                 End Sub
+        caixas.Start()
+        relogio.Start()
+        Try
+            abrir()
+        Finally
+            relogio.Dispose()
+            caixas.Dispose()
+        End Try
+        Return mensagens
+    End Function
+
+    ''' <summary>A designer field (Friend WithEvents property) or private field of the form.</summary>
+    Public Function Membro(ByVal o As Object, ByVal nome As String) As Object
+        Dim p = o.GetType().GetProperty(nome, Flags)
+        If p IsNot Nothing Then Return p.GetValue(o)
+        Return o.GetType().GetField(nome, Flags).GetValue(o)
+    End Function
+
+    ''' <summary>Clicks a tool bar item of the form, as the user does.</summary>
+    Public Sub Clica(ByVal o As Object, ByVal nome As String)
+        CType(Membro(o, nome), DevExpress.XtraBars.BarItem).PerformClick()
+        Application.DoEvents()
+    End Sub
+End Module
