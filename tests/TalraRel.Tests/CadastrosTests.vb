@@ -43,4 +43,20 @@ Public Class CadastrosTests
         Assert.Equal("ADMINISTRADOR", CStr(linha.Rows(0)(1)))
     End Sub
 
+    ' J-054-18 Cadastros ▸ Fornecedores: a new supplier without a name is not saved; the screen says why
+    <Fact>
+    Public Sub FornecedorSemNomeRecusado()
+        Dim antes = CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [Fornecedores]").Rows(0)(0))
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Fornecedor)(
+            Sub() FuncoesDados.TelaCadastroFornecedor(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtNomeFornecedor"), Control).Text = "  "
+                Tela.Clica(t, "btnMenuNovo")
+                Assert.True(CBool(Tela.Membro(t, "VariavelGravacao")))
+            End Sub)
+        Assert.Equal({"Formato inválido: Nome em branco!"}, mensagens)
+        Assert.Equal(antes, CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [Fornecedores]").Rows(0)(0)))
+    End Sub
+
 End Class

@@ -1,5 +1,6 @@
 Imports System.Reflection
 Imports System.Windows.Forms
+Imports Xunit
 
 ''' <summary>
 ''' Opens a register as its menu item does (the FuncoesDados opener, which shows it modal) and
@@ -24,6 +25,7 @@ Public Module Tela
     Public Function Abre(Of T As Form)(ByVal abrir As Action, ByVal passos As Action(Of T)) As List(Of String)
         Dim mensagens As New List(Of String)
         Dim conduzida As Boolean = False
+        Dim falha As Exception = Nothing
         Dim limite = Date.Now.AddSeconds(60)
         Dim caixas As New Timer With {.Interval = 150}
         AddHandler caixas.Tick, Sub()
@@ -50,6 +52,8 @@ Public Module Tela
                                      relogio.Stop()
                                      Try
                                          passos(tela)
+                                     Catch ex As Exception
+                                         falha = ex
                                      Finally
                                          tela.Close()
                                      End Try
@@ -62,6 +66,8 @@ Public Module Tela
             relogio.Dispose()
             caixas.Dispose()
         End Try
+        If falha IsNot Nothing Then Throw New Exception(falha.Message, falha)
+        Assert.True(conduzida, GetType(T).Name & " did not open")
         Return mensagens
     End Function
 
