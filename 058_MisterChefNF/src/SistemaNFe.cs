@@ -67,7 +67,7 @@ namespace MisterChefNF
                 return false;
             }
 
-            if (!FuncoesDados.leSeguranca(FuncoesDados.retornoSeguranca))
+            if (!FuncoesDados.leSeguranca(FuncoesDados.retornoSeguranca, null))
                 return false;
 
             return true;
@@ -290,13 +290,13 @@ namespace MisterChefNF
 
                 retorno.Add(new FormaPagamentoDTO()
                 {
-                    Tipo = TipoFormaPagamentoEnum.Cartao,
+                    Tipo = TipoFormaPagamentoEnum.CartaoDeCredito,
                     Valor = frmPgto.ValorCartao,
                 });
 
                 retorno.Add(new FormaPagamentoDTO()
                 {
-                    Tipo = TipoFormaPagamentoEnum.TicketRestaurante,
+                    Tipo = TipoFormaPagamentoEnum.Ticket,
                     Valor = frmPgto.ValorTicket,
                 });
 
@@ -343,7 +343,7 @@ namespace MisterChefNF
             }
 
             GUIDVenda guidvenda = new GUIDVenda();
-            guidvenda.set_GuidTipoNota(frmPgto.TipoNfeEntrega, nfe.GuidNFe.ToString());
+            guidvenda[frmPgto.TipoNfeEntrega] = nfe.GuidNFe.ToString();
 
             if (nfe.DestinatarioRemetente != null)
             {
