@@ -30,3 +30,21 @@ AS
 -- makes room at @Controle for an entry dated before the later ones: they move one place on
 UPDATE [Livro Caixa] SET [Controle] = [Controle] + 1 WHERE [Controle] >= @Controle AND [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
+CREATE PROCEDURE [Contra_Vale_Inserir]
+@DataHora datetime = NULL,
+@Operador varchar(255) = NULL,
+@Valor decimal(18,4) = NULL,
+@Periodo varchar(100) = NULL,
+@DataCaixa datetime = NULL,
+@Loja int = NULL,
+@Entrega bit = NULL,
+@Cupom int = NULL,
+@Caixa int = NULL,
+@DeliveryLive bit = NULL,
+@GuidNfe varchar(50) = NULL,
+@GuidVenda varchar(50) = NULL
+AS
+-- a change voucher the till issued (the closing moves it to [Contra Vales Emitidos])
+INSERT INTO [Contra Vales Emitidos Local] ([Data/Hora], [Operador], [Valor], [Período], [Data Caixa], [Loja], [Entrega], [Nº Cupom], [Nº Caixa], [Delivery Live], [GuidNfe], [GuidVenda])
+VALUES (@DataHora, @Operador, @Valor, @Periodo, @DataCaixa, @Loja, @Entrega, @Cupom, @Caixa, @DeliveryLive, @GuidNfe, @GuidVenda)
+GO

@@ -2192,7 +2192,18 @@ CREATE TABLE [Contra Vales Emitidos] (
 )
 GO
 CREATE TABLE [Contra Vales Emitidos Local] (
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Data/Hora] datetime NULL,
+[Operador] varchar(100) NULL,
+[Valor] decimal(18,4) NULL,
+[Período] varchar(100) NULL,
+[Loja] int NULL,
+[Entrega] bit NULL DEFAULT 0,
+[Nº Cupom] int NULL,
+[Nº Caixa] int NULL,
+[Delivery Live] bit NULL DEFAULT 0,
+[GuidNfe] varchar(50) NULL,
+[GuidVenda] varchar(50) NULL
 )
 GO
 CREATE TABLE [Controle Acesso] (
