@@ -1083,6 +1083,7 @@ CREATE TABLE [Conciliação de Caixa] (
 [Controle] int IDENTITY(1,1) NOT NULL,
 [Tipo Pagamento] varchar(100) NULL,
 [Valor Apurado Original] decimal(18,4) NULL,
+[Data Vencimento] datetime NULL,
 CONSTRAINT [PK_Conciliação de Caixa] PRIMARY KEY ([Controle])
 )
 GO
@@ -2787,6 +2788,8 @@ GO
 CREATE TABLE [Estoque] (
 [Desabilitar Acréscimo em Itens Delivery] bit NULL DEFAULT 0,
 [Subgrupo] varchar(100) NULL,
+[Background LC] int NULL,
+[Foreground LC] int NULL,
 [Loja] int NOT NULL,
 [Não exibir no cardápio] bit NULL DEFAULT 0,
 [Produto Composto] bit NULL DEFAULT 0,
@@ -2866,7 +2869,6 @@ CREATE TABLE [Estoque] (
 [Valor Compra] decimal(18,4) NULL,
 [Prazo Entrega] varchar(100) NULL,
 [Condição Pagamento] varchar(100) NULL,
-[Quantidade] decimal(18,4) NULL,
 [Transferência] varchar(100) NULL,
 [Botao Touch Cor 1] varchar(100) NULL,
 [Botao Touch Cor 2] varchar(100) NULL,
@@ -4025,7 +4027,12 @@ CREATE TABLE [MATERIAL] (
 )
 GO
 CREATE TABLE [mega_b] (
-[Loja] int NULL
+[Loja] int NULL,
+[extenso] varchar(100) NULL,
+[formadepagamento] varchar(100) NULL,
+[codtipodedocumento] int NULL,
+[codconddepagamento] int NULL,
+[classe] varchar(50) NULL
 )
 GO
 CREATE TABLE [Mesas Agrupadas] (
@@ -4206,6 +4213,7 @@ CREATE TABLE [Movimentação] (
 [nomeCliente] varchar(100) NULL,
 [Gerado] decimal(18,4) NULL,
 [CooConferenciaConta] decimal(18,4) NULL,
+[NumeroSerieECFConferenciaConta] varchar(50) NULL,
 [Data/Hora] datetime NULL,
 [telefone] varchar(20) NULL,
 [Nº NFD] int NULL,
@@ -4517,7 +4525,11 @@ CREATE TABLE [Nº Cupom Atual] (
 )
 GO
 CREATE TABLE [Nº Cupons Zerados] (
-[Data Zeramento] datetime NULL
+[Data Zeramento] datetime NULL,
+[Nº Caixa] int NULL,
+[Operador] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Zerado] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Nº NFe Atual] (
@@ -5157,6 +5169,7 @@ CREATE TABLE [Produto] (
 [Produto Local] varchar(100) NULL,
 [Nº Cupom] int NULL,
 [Data Caixa] datetime NULL,
+[Data Operação] datetime NULL,
 [Loja] int NULL,
 [Composição] bit NULL DEFAULT 0,
 [Quantidade] decimal(18,4) NULL,
@@ -5730,6 +5743,8 @@ GO
 CREATE TABLE [Setores de Impressão RF] (
 [Código Setor] int NULL,
 [Setor] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Data Atualização] datetime NULL,
 [Cobrar Serviço] bit NULL DEFAULT 0,
 [Contador Inteiros] int NULL,
 [Código Produto] float NULL,
@@ -6363,13 +6378,13 @@ AS
 INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Saldo Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa], [Nome Caixa]) VALUES (@Abertura, @Saldo, @Troco, @Operador, @Periodo, @Nº_Caixa, @NomePC)
 GO
 CREATE PROCEDURE [Abertura_Caixa_Seleciona_Saldo]
-@CaixaNumero int = NULL,
+@CaixaNumero decimal(18,4) = NULL,
 @Loja int = NULL
 AS
--- the balance the till's last closing left; none closed yet: no row (the screen shows 0)
-SELECT TOP 1 [Saldo Fechamento] FROM [Fechamento de Caixa]
+-- the balance the till's last closing left, 0 when none closed yet (the screen always reads one row)
+SELECT ISNULL((SELECT TOP 1 [Saldo Fechamento] FROM [Fechamento de Caixa]
 WHERE [Nº Caixa] = @CaixaNumero AND (@Loja IS NULL OR [Loja] = @Loja) AND [Data/Hora Fechamento] IS NOT NULL
-ORDER BY [Data/Hora Fechamento] DESC, [Contador] DESC
+ORDER BY [Data/Hora Fechamento] DESC, [Contador] DESC), 0) AS [Saldo Fechamento]
 GO
 CREATE PROCEDURE [Adicional_Insert]
 @Código_Produto float = NULL,
@@ -6689,7 +6704,7 @@ CREATE PROCEDURE [Caixa_XML_Enviado_Insert]
 @Weekly bit = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Caixa XML Enviado] ([Weekly], [Loja]) VALUES (@Weekly, @Loja)
+INSERT INTO [Caixa XML Enviado] ([Data], [Weekly], [Loja]) VALUES (@Envio, @Weekly, @Loja)
 GO
 CREATE PROCEDURE [CaixasemUso_Select]
 AS
@@ -11700,11 +11715,14 @@ SELECT * FROM [Modo Preparo]
 GO
 CREATE PROCEDURE [Monitor_Numero_ID]
 AS
-SELECT * FROM [Monitor]
+-- the next order number the KDS bridge (064) gives an order
+SELECT ISNULL(MAX([Contador Finalização]), 0) + 1 AS [Nº ID] FROM [Monitor]
 GO
 CREATE PROCEDURE [Monitor_Numero_ID_GuidVenda]
+@GuidVendaGravar varchar(50) = NULL
 AS
-SELECT * FROM [Monitor]
+-- the number an order (sale) already took on the KDS, if any
+SELECT MAX([Contador Finalização]) AS [Contador Finalização] FROM [Monitor] WHERE [GuidVendaGravar] = @GuidVendaGravar
 GO
 CREATE PROCEDURE [Motivos_Cancelamento_Carrega_Grade]
 AS
@@ -13335,11 +13353,7 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @Repique bit = NULL,
 @ChequeRG2 varchar(255) = NULL,
 @PagtoPendura bit = NULL,
-@null varchar(255) = NULL,
-@COO varchar(255) = NULL,
-@Nothing decimal(18,4) = NULL,
-@COO2 decimal(18,4) = NULL,
-@Nothing2 decimal(18,4) = NULL,
+@COO decimal(18,4) = NULL,
 @CodigoCliente decimal(18,4) = NULL,
 @VariosCartoes bit = NULL,
 @arzCRE bit = NULL,
@@ -13357,19 +13371,11 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @expLive bit = NULL,
 @NomeTelaBalcao varchar(255) = NULL,
 @GuidNfe varchar(255) = NULL,
-@NULL2 varchar(255) = NULL,
 @Data datetime = NULL,
-@CooConferenciaConta varchar(255) = NULL,
-@p56 varchar(255) = NULL,
-@Config_Perifericos_Serie_ECF varchar(255) = NULL,
+@CooConferenciaConta decimal(18,4) = NULL,
 @SerieFiscal varchar(255) = NULL,
 @NumeroSerieECFConferenciaConta varchar(255) = NULL,
-@NULL3 varchar(255) = NULL,
-@NULL4 varchar(255) = NULL,
-@Config_Perifericos_Serie_ECF2 varchar(255) = NULL,
-@NULL5 varchar(255) = NULL,
-@p64 bit = NULL,
-@p65 bit = NULL,
+@VendaNFCe bit = NULL,
 @GuidVenda varchar(255) = NULL,
 @CodigoIntegracao decimal(18,4) = NULL,
 @CodigoExterno varchar(255) = NULL,
@@ -13377,7 +13383,8 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @VendaSAT bit = NULL,
 @chaveCFe varchar(255) = NULL
 AS
-INSERT INTO [Recebimentos] ([Valor Líquido], [Tipo Pagamento], [Compensado], [Operador], [Loja], [Cartão], [Ticket], [Data Caixa], [Data]) VALUES (@Valor_Líquido, @Tipo_Pagamento, @Compensado, @Operador, @Loja, @Cartão, @Ticket, @Data_Caixa, @Data)
+-- one argument per value CaixaInsertPagamento sends, in its order
+INSERT INTO [Recebimentos] ([Data Operacao], [Valor Líquido], [Valor Total], [Tipo Pagamento], [Data Vencimento], [Compensado], [Operador], [Período], [Loja], [Cartão], [Ticket], [Nº Caixa], [Data Caixa], [Data]) VALUES (@DayHour, @Valor_Líquido, @ValorBruto, @Tipo_Pagamento, @VencimentoDay, @Compensado, @Operador, @ConfigPeriodo, @Loja, @Cartão, @Ticket, @CaixaNumero, @Data_Caixa, ISNULL(@Data, @DayHour))
 GO
 CREATE PROCEDURE [Recebimento_Inserir_Composicoes]
 @Código_Produto float = NULL,
@@ -13729,18 +13736,21 @@ SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Setores_Carrega_Grade]
 AS
-SELECT * FROM [Setores]
+SELECT [Código Setor], [Setor], [Operador], [Data Atualização] FROM [Setores de Impressão RF] ORDER BY [Código Setor]
 GO
 CREATE PROCEDURE [Setores_Deleta_Registro]
 @Codigo int = NULL
 AS
-DELETE FROM [Setores] WHERE [Codigo] = @Codigo
+DELETE FROM [Setores de Impressão RF] WHERE [Código Setor] = @Codigo
 GO
 CREATE PROCEDURE [Setores_Filtra_Grade]
 @Pesquisa varchar(255) = NULL,
 @Busca_Rapida varchar(255) = NULL
 AS
-SELECT * FROM [Setores]
+IF @Pesquisa LIKE 'C%digo%'
+SELECT [Código Setor], [Setor], [Operador], [Data Atualização] FROM [Setores de Impressão RF] WHERE CAST([Código Setor] AS varchar(20)) = @Busca_Rapida
+ELSE
+SELECT [Código Setor], [Setor], [Operador], [Data Atualização] FROM [Setores de Impressão RF] WHERE [Setor] LIKE @Busca_Rapida
 GO
 CREATE PROCEDURE [Setores_Inserir_Registro]
 @Nome varchar(255) = NULL,
@@ -13748,12 +13758,12 @@ CREATE PROCEDURE [Setores_Inserir_Registro]
 @Operador varchar(255) = NULL,
 @Data_Atualização datetime = NULL
 AS
-INSERT INTO [Setores] ([Nome], [Codigo], [Operador], [Data Atualização]) VALUES (@Nome, @Codigo, @Operador, @Data_Atualização)
+INSERT INTO [Setores de Impressão RF] ([Setor], [Código Setor], [Operador], [Data Atualização]) VALUES (@Nome, @Codigo, @Operador, @Data_Atualização)
 GO
 CREATE PROCEDURE [Setores_Seleciona_Registro]
 @Codigo int = NULL
 AS
-SELECT * FROM [Setores] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT [Código Setor], [Setor], [Operador], [Data Atualização] FROM [Setores de Impressão RF] WHERE (@Codigo IS NULL OR [Código Setor] = @Codigo)
 GO
 CREATE PROCEDURE [Setores_Update_Registro]
 @Codigo int = NULL,
@@ -13761,7 +13771,7 @@ CREATE PROCEDURE [Setores_Update_Registro]
 @Data_Atualização datetime = NULL,
 @Operador varchar(255) = NULL
 AS
-UPDATE [Setores] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Codigo] = @Codigo
+UPDATE [Setores de Impressão RF] SET [Setor] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Código Setor] = @Codigo
 GO
 CREATE PROCEDURE [SetoresdeImpressaoRF_Seleciona]
 @valor varchar(255) = NULL
@@ -13839,7 +13849,7 @@ GO
 CREATE PROCEDURE [Table_Live_Select]
 @Function varchar(255) = NULL
 AS
-SELECT * FROM [Table Live]
+SELECT [Numero Cupom] AS [Nº Cupom], [Nome Computador], [Cancelado], [Day Caixa] AS [Data Caixa], [Numero Caixa] AS [Nº Caixa], [Numero Loja] AS [Nº Loja], [Cupom Reenvio] AS [Reenvio] FROM [Table Live]
 GO
 CREATE PROCEDURE [Table_Live_Update]
 @Numero_Cupom int = NULL,
@@ -13862,7 +13872,7 @@ GO
 CREATE PROCEDURE [Terminal_IP_Deleta_Registro]
 @Codigo int = NULL
 AS
-DELETE FROM [Terminal IP] WHERE [Codigo] = @Codigo
+DELETE FROM [Terminal IP] WHERE [Terminal] = @Codigo
 GO
 CREATE PROCEDURE [Terminal_IP_Inserir_Registro]
 @Nome varchar(255) = NULL,
@@ -13870,12 +13880,12 @@ CREATE PROCEDURE [Terminal_IP_Inserir_Registro]
 @Operador varchar(255) = NULL,
 @Data_Atualização datetime = NULL
 AS
-INSERT INTO [Terminal IP] ([Nome], [Codigo], [Operador], [Data Atualização]) VALUES (@Nome, @Codigo, @Operador, @Data_Atualização)
+INSERT INTO [Terminal IP] ([IP], [Terminal], [Operador], [Data Atualização]) VALUES (@Nome, @Codigo, @Operador, @Data_Atualização)
 GO
 CREATE PROCEDURE [Terminal_IP_Seleciona_Registro]
 @Codigo int = NULL
 AS
-SELECT * FROM [Terminal IP] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+SELECT * FROM [Terminal IP] WHERE (@Codigo IS NULL OR [Terminal] = @Codigo)
 GO
 CREATE PROCEDURE [Terminal_IP_Update_Registro]
 @Codigo int = NULL,
@@ -13883,7 +13893,7 @@ CREATE PROCEDURE [Terminal_IP_Update_Registro]
 @Data_Atualização datetime = NULL,
 @Operador varchar(255) = NULL
 AS
-UPDATE [Terminal IP] SET [Nome] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Codigo] = @Codigo
+UPDATE [Terminal IP] SET [IP] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Terminal] = @Codigo
 GO
 CREATE PROCEDURE [Ticket_1a1_ECF_Insert]
 @Nº_Ticket decimal(18,4) = NULL,
