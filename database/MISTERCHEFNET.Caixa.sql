@@ -2,13 +2,16 @@ CREATE PROCEDURE [Retirada_Verifica_Saldo]
 @TipoPagamento varchar(100) = NULL,
 @CaixaNumero int = NULL
 AS
--- what the till holds in one form of payment: received less withdrawn (cash adds the opening's change)
+-- what the till holds in one form of payment since its open opening: received ([Recebimentos]) less withdrawn
+-- ([Sangrias Local]); cash adds the opening's float (as Sangria_Verifica_Saldo counts it)
+DECLARE @Abertura datetime
 DECLARE @Troco decimal(18,4)
 DECLARE @Recebido decimal(18,4)
 DECLARE @Retirado decimal(18,4)
-SELECT @Troco = ISNULL(SUM([Troco]), 0) FROM [Abertura Caixa] WHERE [Data/Hora Fechamento] IS NULL AND [Nº Caixa] = @CaixaNumero AND @TipoPagamento = 'DINHEIRO'
-SELECT @Recebido = ISNULL(SUM([valor total]), 0) FROM [Caixa Local] WHERE [tipo pagamento] = @TipoPagamento AND ISNULL([sangria], 0) = 0 AND (ISNULL([nº caixa], '') = '' OR [nº caixa] = CAST(@CaixaNumero AS varchar(100)))
-SELECT @Retirado = ISNULL(SUM([Valor]), 0) FROM [Sangrias Local] WHERE [Tipo Pagamento] = @TipoPagamento AND (@CaixaNumero IS NULL OR [Nº Caixa] = @CaixaNumero)
+SELECT @Abertura = MIN([Data/Hora Abertura]), @Troco = ISNULL(SUM([Troco]), 0) FROM [Abertura Caixa] WHERE [Data/Hora Fechamento] IS NULL AND ([Nº Caixa] = @CaixaNumero OR [Nº Caixa] IS NULL)
+IF @TipoPagamento <> 'DINHEIRO' SET @Troco = 0
+SELECT @Recebido = ISNULL(SUM([Valor Líquido]), 0) FROM [Recebimentos] WHERE [Tipo Pagamento] = @TipoPagamento AND [Data] >= @Abertura AND ([Nº Caixa] = @CaixaNumero OR [Nº Caixa] IS NULL)
+SELECT @Retirado = ISNULL(SUM([Valor]), 0) FROM [Sangrias Local] WHERE [Tipo Pagamento] = @TipoPagamento AND ([Nº Caixa] = @CaixaNumero OR [Nº Caixa] IS NULL)
 SELECT @Troco + @Recebido - @Retirado AS [Saldo Caixa]
 GO
 CREATE PROCEDURE [Livro_Caixa_Update_Controle]
