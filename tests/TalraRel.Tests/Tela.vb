@@ -66,7 +66,7 @@ Public Module Tela
             relogio.Dispose()
             caixas.Dispose()
         End Try
-        If falha IsNot Nothing Then Throw New Exception(falha.Message, falha)
+        If falha IsNot Nothing Then Throw New Exception(falha.Message & " (mensagens: " & String.Join(" / ", mensagens) & ")", falha)
         Assert.True(conduzida, GetType(T).Name & " did not open")
         Return mensagens
     End Function
