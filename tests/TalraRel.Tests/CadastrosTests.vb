@@ -59,4 +59,18 @@ Public Class CadastrosTests
         Assert.Equal(antes, CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [Fornecedores]").Rows(0)(0)))
     End Sub
 
+    ' J-054-21 Cadastros ▸ Lojas ▸ Lojas: the stores' screen opens (its certificate list read from
+    ' the user's store MY) with the stores in its list
+    <Fact>
+    Public Sub LojasAbreComAsLojas()
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Lojas)(
+            Sub() FuncoesDados.TelaCadastroLoja(False, False),
+            Sub(t)
+                Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Assert.Contains("1", Enumerable.Range(0, grade.DataRowCount).Select(Function(i) grade.GetRowCellDisplayText(i, "Código Loja")))
+                Assert.Equal("", CType(Tela.Membro(t, "cbNFe_Certificado"), ComboBox).Items(0))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
 End Class

@@ -20,7 +20,13 @@ Public Module Tela
         Config.ConfigUsuarioCodigo = "1"
         Config.ConfigUsuarioNome = "ADMINISTRADOR"
         ClasseFuncoesGerais.ConfigLoja = "1"
+        ' the user's personal certificate store under the name MY, as start links it
+        Dim certificados = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), ".mono/certs")
+        IO.Directory.CreateDirectory(IO.Path.Combine(certificados, "My"))
+        If Not IO.Directory.Exists(IO.Path.Combine(certificados, "MY")) Then symlink("My", IO.Path.Combine(certificados, "MY"))
     End Sub
+
+    Private Declare Function symlink Lib "libc" (ByVal alvo As String, ByVal link As String) As Integer
 
     Public Function Abre(Of T As Form)(ByVal abrir As Action, ByVal passos As Action(Of T)) As List(Of String)
         Dim mensagens As New List(Of String)
