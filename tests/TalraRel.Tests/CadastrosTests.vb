@@ -19,6 +19,8 @@ Public Class CadastrosTests
 
     Private Shared Sub Limpa()
         Ambiente.Consulta("DELETE FROM [Bairros] WHERE [Bairro] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
     End Sub
 
     ' J-054-7 Cadastros ▸ Bairros: F3 starts a new neighbourhood, F3 again saves it with its store
@@ -41,6 +43,33 @@ Public Class CadastrosTests
         Assert.Equal(1, linha.Rows.Count)
         Assert.Equal(1, CInt(linha.Rows(0)(0)))
         Assert.Equal("ADMINISTRADOR", CStr(linha.Rows(0)(1)))
+    End Sub
+
+    ' J-054-10 Cadastros ▸ Clientes: a new customer with phone, address and delivery fee is saved
+    <Fact>
+    Public Sub ClienteNovoGravado()
+        Ambiente.Consulta("INSERT INTO [IBGE Municipio] ([CODIGO IBGE], [MUNICIPIO]) VALUES (2999127, 'TESTE I27 CIDADE')")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Clientes)(
+            Sub() FuncoesDados.TelaCadastroClientes(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtNomeCliente"), Control).Text = "TESTE I27 CLIENTE"
+                CType(Tela.Membro(t, "txtDDD"), Control).Text = "11"
+                CType(Tela.Membro(t, "txtTelefone"), Control).Text = "55551234"
+                CType(Tela.Membro(t, "txtEndereco"), Control).Text = "RUA DO TESTE"
+                CType(Tela.Membro(t, "txtNumerico"), Control).Text = "100"
+                CType(Tela.Membro(t, "txtBairro"), Control).Text = "CENTRO"
+                CType(Tela.Membro(t, "txtTaxaEntrega"), Control).Text = "5,00"
+                CType(Tela.Membro(t, "cbTipoPessoa"), ComboBox).SelectedIndex = 0
+                CType(Tela.Membro(t, "cbEstado"), ComboBox).SelectedValue = 29
+                CType(Tela.Membro(t, "cbCidade"), ComboBox).SelectedValue = 2999127
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(mensagens.SequenceEqual({"Deseja cadastrar mais fichas ?"}), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [Telefone], [DDD], [Taxa Entrega], [Loja] FROM [Clientes] WHERE [Nome Cliente] = 'TESTE I27 CLIENTE'")
+        Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal("55551234", CStr(linha.Rows(0)("Telefone")))
+        Assert.Equal(5D, CDec(linha.Rows(0)("Taxa Entrega")))
     End Sub
 
     ' J-054-18 Cadastros ▸ Fornecedores: a new supplier without a name is not saved; the screen says why
