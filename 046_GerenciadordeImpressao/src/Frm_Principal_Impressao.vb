@@ -30,7 +30,7 @@ Public Class Frm_Principal_Impressao
         Dim mensagem, arquivo As String
         Dim erro, janela As Integer
         Dim Result As Boolean
-        arquivo = "c:\ms\misterchefnet\Uteis\Gerenciador de Impressao.txt"
+        arquivo = "c:\ms\sellerionet\Uteis\Gerenciador de Impressao.txt"
         Result = Util.File.tranca(arquivo, janela)
         If Not Result Then
             MsgBox("Outra instância do aplicativo [Gerenciador de Impressao] está em execução !", vbExclamation, Config.paf_nome)
