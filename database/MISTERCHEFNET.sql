@@ -2891,7 +2891,7 @@ CREATE TABLE [Estoque] (
 [Promo Data Fim] datetime NULL,
 [Promo Hora Inicio] varchar(100) NULL,
 [Promo Hora Fim] varchar(100) NULL,
-[Promo Percentual] decimal(18,4) NULL,
+[Promo Percentual] bit NULL DEFAULT 0,
 [Exige Observação] bit NULL DEFAULT 0,
 [Integracao Chopp Control] bit NULL DEFAULT 0,
 [Inventario no Fechamento] bit NULL DEFAULT 0,
@@ -3345,7 +3345,7 @@ CREATE TABLE [G-ECF Ativo] (
 GO
 CREATE TABLE [G-ECF Comandos] (
 [G-Ecf Pagamentos] varchar(100) NULL,
-[Nsu] decimal(18,4) NULL,
+[Nsu] int NULL,
 [ImpressaoBloqueada] bit NULL DEFAULT 0,
 [Servidor G-ECF] varchar(100) NULL,
 [Finalizado] bit NULL DEFAULT 0,
@@ -3373,7 +3373,7 @@ CREATE TABLE [G-ECF Configurações] (
 )
 GO
 CREATE TABLE [G-ECF Dados] (
-[Nsu] decimal(18,4) NULL,
+[Nsu] int NULL,
 [Valor] decimal(18,4) NULL,
 [Código Produto] float NULL,
 [Nome Produto] varchar(100) NULL,
@@ -3394,7 +3394,7 @@ CREATE TABLE [G-ECF Dados] (
 )
 GO
 CREATE TABLE [G-ECF Pagamentos] (
-[Nsu] decimal(18,4) NULL,
+[Nsu] int NULL,
 [Dinheiro] decimal(18,4) NULL,
 [Cheque] decimal(18,4) NULL,
 [Cartao] decimal(18,4) NULL,
@@ -3437,7 +3437,7 @@ CREATE TABLE [G-ECF Realizados] (
 )
 GO
 CREATE TABLE [GECFCartoes] (
-[NSU] decimal(18,4) NULL,
+[NSU] int NULL,
 [NomeCartao] varchar(100) NULL,
 [ValorCartao] decimal(18,4) NULL
 )

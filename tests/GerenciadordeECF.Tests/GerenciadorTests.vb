@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.Serialization
 Imports System.Windows.Forms
@@ -43,6 +44,37 @@ Public Class GerenciadorTests
             principal.Dispose()
         Finally
             Ambiente.Consulta("DELETE FROM [G-ECF Comandos] WHERE [Nsu] = 9044")
+        End Try
+    End Sub
+    ' J-044-1: a counter sale the till queues for the G-ECF manager (GravaBancoGECF, command 0001,
+    ' its items from [Movimentação]) is what the manager's loop takes for this PC: the command, the
+    ' payment and the item as GECF_BLL reads them before it prints
+    <Fact>
+    Public Sub VendaEnfileiradaLidaPeloGerenciador()
+        Dim cls = CType(Modulo.GetField("ComCLS").GetValue(Nothing), ClassesMisterChefNet.ClasseFuncoesGerais)
+        Assert.True(cls.ConfiguracaoMrCHEF(True, False))
+        ClassesMisterChefNet.Configuracoes.Config.CaixaNumero = "1"
+        Dim loja = CInt(ClassesMisterChefNet.Configuracoes.Config.NumeroLojaIni)
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = -7044; DELETE FROM [Estoque] WHERE [Código Produto] = 70441; " &
+                          "INSERT INTO [Movimentação] ([Mesa], [Código Produto], [Nome Produto], [Preço Original], [Preço], [Imposto], [Tributo], [Quantidade], [Contador Inteiros], [1/3], [Impresso Fiscal], [Data/Hora]) " &
+                          "VALUES (-7044, 70441, 'SUCO DE UVA', 6.5, 6.5, 18, 'T', 2, 1, 0, 0, GETDATE()); " &
+                          "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Texto Fiscal], [Unidade], [Imposto], [Tributo]) VALUES (70441, " & loja & ", 'SUCO DE UVA', 'SUCO DE UVA', 'UN', 18, 'T')")
+        Dim nsu As Integer = 0
+        Try
+            Assert.True(cls.GravaBancoGECF(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, False, "0001", Now, , "", ClassesMisterChefNet.Configuracoes.Config.ConexaoDadosLocal, False, False, False, "13,00", , , , , , , , False, "-7044", , , , , "Balcao", , , , , , , , , , , , , , , , nsu))
+            Dim dal As New DAL.GECF_DAL(cls)
+            Dim comando = dal.GetComandos().Single()
+            Assert.Equal(nsu, comando.Nsu)
+            Dim venda = dal.GetVenda(comando.Nsu, loja).Single()
+            Assert.Equal(13D, venda.Dinheiro)
+            Assert.Equal(-7044, venda.Mesa)
+            Dim item = venda.Produtos.Single()
+            Assert.Equal("SUCO DE UVA", item.TextoFiscal)
+            Assert.Equal(2D, item.Quantidade)
+            Assert.Equal(6.5D, item.Preco)
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = -7044; DELETE FROM [Estoque] WHERE [Código Produto] = 70441; " &
+                              "DELETE FROM [G-ECF Comandos] WHERE [Nsu] = " & nsu & "; DELETE FROM [G-ECF Pagamentos] WHERE [Nsu] = " & nsu & "; DELETE FROM [G-ECF Dados] WHERE [Nsu] = " & nsu & "; DELETE FROM [GECFCartoes] WHERE [NSU] = " & nsu)
         End Try
     End Sub
 End Class
