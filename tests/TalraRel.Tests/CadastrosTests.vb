@@ -21,6 +21,11 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Bairros] WHERE [Bairro] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [CST] WHERE [Nome CST] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Estoque Cadastro] WHERE [Nome Estoque] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Motivos Cancelamento] WHERE [Cancelamento] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Observações] WHERE [Observação] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Tickets] WHERE [Nome Ticket] LIKE 'TESTE I27%'")
     End Sub
 
     ' J-054-7 Cadastros ▸ Bairros: F3 starts a new neighbourhood, F3 again saves it with its store
@@ -100,6 +105,68 @@ Public Class CadastrosTests
                 Assert.Equal("", CType(Tela.Membro(t, "cbNFe_Certificado"), ComboBox).Items(0))
             End Sub)
         Assert.Empty(mensagens)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a register through its menu opener, starts a new record with F3 (unless an empty list
+    ''' opened it in insert mode), types the fields and saves with F3 again; returns the messages.
+    ''' </summary>
+    Private Shared Function Novo(Of F As Form)(ByVal abrir As Action, ByVal modo As String, ByVal campos As IDictionary(Of String, String)) As List(Of String)
+        Return Tela.Abre(Of F)(abrir,
+            Sub(t)
+                If Not CBool(Tela.Membro(t, modo)) Then Tela.Clica(t, "btnMenuNovo")
+                For Each campo In campos
+                    CType(Tela.Membro(t, campo.Key), Control).Text = campo.Value
+                Next
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+    End Function
+
+    ' J-054-14 Cadastros ▸ CST/CSOSN: a new tax situation code is saved
+    <Fact>
+    Public Sub CstNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_CST)(Sub() FuncoesDados.TelaCadastroCST(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtCodigo", "998"}, {"txtNome", "TESTE I27 CST"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal("998", CStr(Ambiente.Consulta("SELECT [Código CST] FROM [CST] WHERE [Nome CST] = 'TESTE I27 CST'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-17 Cadastros ▸ Estoque Auxiliar: a new stock location of the store is saved
+    <Fact>
+    Public Sub EstoqueAuxiliarNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_Estoque)(Sub() FuncoesDados.TelaCadastroEstoqueAuxiliar(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtNomeEstoque", "TESTE I27 DEPOSITO"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(1, CInt(Ambiente.Consulta("SELECT [Loja] FROM [Estoque Cadastro] WHERE [Nome Estoque] = 'TESTE I27 DEPOSITO'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-25 Cadastros ▸ Motivos de Cancelamento: a new reason is saved
+    <Fact>
+    Public Sub MotivoCancelamentoNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_Motivos_Cancelamentos)(Sub() FuncoesDados.TelaCadastroMotivosCancelamentos(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtNomeMotivo", "TESTE I27 MOTIVO"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal("ADMINISTRADOR", CStr(Ambiente.Consulta("SELECT [Operador] FROM [Motivos Cancelamento] WHERE [Cancelamento] = 'TESTE I27 MOTIVO'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-26 Cadastros ▸ Observações de Pedido: a new kitchen note is saved under its code
+    <Fact>
+    Public Sub ObservacaoNovaGravada()
+        Dim mensagens = Novo(Of FRM_Cadastro_Observacao_Pedido)(Sub() FuncoesDados.TelaCadastroObservacoesPedido(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtCodigoObservacao", "99127"}, {"txtNomeObservacao", "TESTE I27 SEM CEBOLA"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(99127, CInt(Ambiente.Consulta("SELECT [Código Observação] FROM [Observações] WHERE [Observação] = 'TESTE I27 SEM CEBOLA'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-40 Cadastros ▸ Tickets: a new meal voucher with its days and fees is saved in the store
+    <Fact>
+    Public Sub TicketNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_Tickets)(Sub() FuncoesDados.TelaCadastroTickets(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtNomeTicket", "TESTE I27 TICKET"}, {"txtNDias", "30"}, {"txtDescontoOperadora", "3,5"}, {"txtTaxaBancaria", "1"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [No Dias], [Desconto], [Loja] FROM [Tickets] WHERE [Nome Ticket] = 'TESTE I27 TICKET'")
+        Assert.Equal(30, CInt(linha.Rows(0)("No Dias")))
+        Assert.Equal(3.5D, CDec(linha.Rows(0)("Desconto")))
     End Sub
 
 End Class
