@@ -21,6 +21,10 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Bairros] WHERE [Bairro] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [CFOP] WHERE [Nome CFOP] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Nome Conta] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Motivos Pontos Franquia] WHERE [Nome Motivo] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Regiao] WHERE [NOME_REGIAO] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [CST] WHERE [Nome CST] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Estoque Cadastro] WHERE [Nome Estoque] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Motivos Cancelamento] WHERE [Cancelamento] LIKE 'TESTE I27%'")
@@ -167,6 +171,44 @@ Public Class CadastrosTests
         Dim linha = Ambiente.Consulta("SELECT [No Dias], [Desconto], [Loja] FROM [Tickets] WHERE [Nome Ticket] = 'TESTE I27 TICKET'")
         Assert.Equal(30, CInt(linha.Rows(0)("No Dias")))
         Assert.Equal(3.5D, CDec(linha.Rows(0)("Desconto")))
+    End Sub
+
+    ' J-054-9 Cadastros ▸ CFOP: a new fiscal operation code is saved with its NF-e purpose
+    <Fact>
+    Public Sub CfopNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_CFOP)(Sub() FuncoesDados.TelaCadastroCFOP(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtCodigo", "9991"}, {"txtNome", "TESTE I27 CFOP"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(1, Ambiente.Consulta("SELECT [FinalidadeNFe] FROM [CFOP] WHERE [Nome CFOP] = 'TESTE I27 CFOP'").Rows.Count)
+    End Sub
+
+    ' J-054-12 Cadastros ▸ Contas Financeiras: a new bank account of the store is saved with its limit
+    <Fact>
+    Public Sub ContaFinanceiraNovaGravada()
+        Dim mensagens = Novo(Of FRM_Cadastro_Contas_Financeiras)(Sub() FuncoesDados.TelaCadastroContasFinanceiras(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtCodigoConta", "99127"}, {"txtCodigoBanco", "001"}, {"txtNomeConta", "TESTE I27 CONTA"}, {"txtLimite", "1000"}, {"txtNomeAgencia", "CENTRO"}, {"txtCodAgencia", "0001"}, {"txtContaCorrente", "12345-6"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [Limite], [Conta Corrente], [Loja] FROM [Contas Financeiras] WHERE [Nome Conta] = 'TESTE I27 CONTA'")
+        Assert.Equal(1000D, CDec(linha.Rows(0)("Limite")))
+        Assert.Equal("12345-6", CStr(linha.Rows(0)("Conta Corrente")))
+    End Sub
+
+    ' J-054-22 Cadastros ▸ Lojas ▸ Pontos Franquia: a new points reason is saved with its points
+    <Fact>
+    Public Sub MotivoPontosNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_Pontos_Franquias)(Sub() FuncoesDados.TelaCadastroMotivosPontosFranquia(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtNomeMotivo", "TESTE I27 PONTOS"}, {"txtQtdePontos", "15"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(15D, CDec(Ambiente.Consulta("SELECT [Quantidade Ponto] FROM [Motivos Pontos Franquia] WHERE [Nome Motivo] = 'TESTE I27 PONTOS'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-37 Cadastros ▸ Região: a new delivery region is saved
+    <Fact>
+    Public Sub RegiaoNovaGravada()
+        Dim mensagens = Novo(Of FRM_Cadastro_Regiao)(Sub() FuncoesDados.TelaCadastroRegiao(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtNome", "TESTE I27 REGIAO"}, {"txtDesc", "ZONA NORTE"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando") OrElse m.Contains("Erro")), String.Join(" / ", mensagens))
+        Assert.Equal("ZONA NORTE", CStr(Ambiente.Consulta("SELECT [DESC_REGIAO] FROM [Regiao] WHERE [NOME_REGIAO] = 'TESTE I27 REGIAO'").Rows(0)(0)))
     End Sub
 
 End Class
