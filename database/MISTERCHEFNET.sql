@@ -385,7 +385,7 @@ CREATE TABLE [Cadastro Ruas] (
 [NOME_RUA] varchar(100) NULL,
 [Observação] varchar(255) NULL,
 [Operador] varchar(100) NULL,
-[TIPO] int NULL,
+[TIPO] varchar(100) NULL,
 [Taxa de Entrega] decimal(18,4) NULL,
 [UF] varchar(2) NULL,
 [IBGE Cidade] varchar(100) NULL,
@@ -6572,26 +6572,32 @@ AS
 SELECT * FROM [Cadastro Ruas]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Inserir_Registro]
-@RD_ColReg varchar(255) = NULL,
-@C_Texto varchar(255) = NULL,
-@C_Texto2 varchar(255) = NULL,
-@C_Texto3 varchar(255) = NULL,
-@C_Texto4 varchar(255) = NULL,
-@C_Texto5 varchar(255) = NULL,
-@RD_ColReg2 varchar(255) = NULL,
-@C_Texto6 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@CEP varchar(10) = NULL,
+@NomeRua varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Tipo varchar(100) = NULL,
+@UF varchar(2) = NULL,
+@TaxaEntrega decimal(18,4) = NULL,
+@Observacao varchar(255) = NULL,
+@Operador varchar(100) = NULL,
+-- two flags the screen passes as False; nothing reads them
 @p10 bit = NULL,
 @p11 bit = NULL,
-@null varchar(255) = NULL,
-@null2 varchar(255) = NULL
+@IBGECidade varchar(100) = NULL,
+@IBGEUF varchar(2) = NULL
 AS
-INSERT INTO [Cadastro Ruas] ([RD ColReg], [C Texto], [Operador], [null]) VALUES (@RD_ColReg, @C_Texto, @Operador, @null)
+INSERT INTO [Cadastro Ruas] ([BAIRRO], [CEP], [NOME_RUA], [CIDADE], [TIPO], [UF], [Taxa de Entrega], [Observação], [Operador], [IBGE Cidade], [IBGE UF])
+VALUES (@Bairro, @CEP, @NomeRua, @Cidade, @Tipo, @UF, @TaxaEntrega, @Observacao, @Operador, @IBGECidade, @IBGEUF)
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Seleciona_Registro]
-@Codigo float = NULL
+@Codigo float = NULL,
+@Maximo bit = 0
 AS
-SELECT * FROM [Cadastro Ruas] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+-- @Maximo 1: the street saved last
+SELECT * FROM [Cadastro Ruas]
+WHERE (ISNULL(@Maximo, 0) = 0 AND [Contador] = @Codigo)
+   OR (@Maximo = 1 AND [Contador] = (SELECT MAX([Contador]) FROM [Cadastro Ruas]))
 GO
 CREATE PROCEDURE [Caixa_XML_Enviado_Insert]
 @Envio datetime = NULL,

@@ -21,6 +21,7 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Bairros] WHERE [Bairro] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Cadastro Ruas] WHERE [BAIRRO] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [CFOP] WHERE [Nome CFOP] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Nome Conta] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Motivos Pontos Franquia] WHERE [Nome Motivo] LIKE 'TESTE I27%'")
@@ -209,6 +210,30 @@ Public Class CadastrosTests
             New Dictionary(Of String, String) From {{"txtNome", "TESTE I27 REGIAO"}, {"txtDesc", "ZONA NORTE"}})
         Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando") OrElse m.Contains("Erro")), String.Join(" / ", mensagens))
         Assert.Equal("ZONA NORTE", CStr(Ambiente.Consulta("SELECT [DESC_REGIAO] FROM [Regiao] WHERE [NOME_REGIAO] = 'TESTE I27 REGIAO'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-38 Cadastros ▸ Ruas e CEP: a street of a neighbourhood is saved with its delivery fee
+    <Fact>
+    Public Sub RuaNovaGravadaComTaxaDeEntrega()
+        Ambiente.Consulta("INSERT INTO [IBGE Municipio] ([CODIGO IBGE], [MUNICIPIO]) VALUES (2999127, 'TESTE I27 CIDADE')")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Ruas)(
+            Sub() FuncoesDados.TelaCadastroRuasCEP(False, False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "GravandoRuaCEPArz")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtTipoRua"), Control).Text = "RUA"
+                CType(Tela.Membro(t, "txtNomeRua"), Control).Text = "DAS FLORES"
+                CType(Tela.Membro(t, "txtBairro"), Control).Text = "TESTE I27 CENTRO"
+                CType(Tela.Membro(t, "txtCEP"), Control).Text = "40000-000"
+                CType(Tela.Membro(t, "cbEstado"), ComboBox).SelectedValue = 29
+                CType(Tela.Membro(t, "cbCidade"), ComboBox).SelectedValue = 2999127
+                CType(Tela.Membro(t, "txtTaxaEntrega"), Control).Text = "7,50"
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [NOME_RUA], [CEP], [Taxa de Entrega], [UF] FROM [Cadastro Ruas] WHERE [BAIRRO] = 'TESTE I27 CENTRO'")
+        Assert.Equal("DAS FLORES", CStr(linha.Rows(0)("NOME_RUA")))
+        Assert.Equal("40000000", CStr(linha.Rows(0)("CEP")))
+        Assert.Equal(7.5D, CDec(linha.Rows(0)("Taxa de Entrega")))
     End Sub
 
 End Class
