@@ -21,6 +21,8 @@ Public Class ProdutosTests
 
     Private Shared Sub Limpa()
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Codigo)
+        Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Unidades] WHERE [descricao] LIKE 'TESTE I27%'")
     End Sub
 
     Private Shared Sub Escreve(ByVal o As Object, ByVal nome As String, ByVal texto As String)
@@ -63,6 +65,38 @@ Public Class ProdutosTests
         Assert.Equal(18D, CDec(linha.Rows(0)("Imposto")))
         Assert.Equal(21069090, CInt(linha.Rows(0)("COD_NCM")))
         Assert.Equal("07", CStr(linha.Rows(0)("CST_PIS")))
+    End Sub
+
+    ' J-054-33 Produtos ▸ Grupos e Subgrupos: a new group of the store is saved
+    <Fact>
+    Public Sub GrupoNovoGravado()
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Grupo_Subgrupo)(
+            Sub() FuncoesDados.TelaCadastroGrupoSubgrupo(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "ComGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "chkGrupo"), CheckBox).Checked = True
+                CType(Tela.Membro(t, "txtDescricao"), Control).Text = "TESTE I27 BEBIDAS"
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [Grupo], [Loja] FROM [Grupo Subgrupo] WHERE [Descrição] = 'TESTE I27 BEBIDAS'")
+        Assert.Equal("GRUPO", CStr(linha.Rows(0)("Grupo")))
+        Assert.Equal(1, CInt(linha.Rows(0)("Loja")))
+    End Sub
+
+    ' J-054-34 Produtos ▸ Unidades: a new unit of measure is saved
+    <Fact>
+    Public Sub UnidadeNovaGravada()
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Unidade)(
+            Sub() FuncoesDados.telaCadastroUnidade(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "gravando")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtSigla"), Control).Text = "I27"
+                CType(Tela.Membro(t, "txtDescritivo"), Control).Text = "TESTE I27 UNIDADE"
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal("I27", CStr(Ambiente.Consulta("SELECT [unidade] FROM [Unidades] WHERE [descricao] = 'TESTE I27 UNIDADE'").Rows(0)(0)))
     End Sub
 
 End Class
