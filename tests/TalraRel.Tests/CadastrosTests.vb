@@ -21,6 +21,7 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Bairros] WHERE [Bairro] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Contadores] WHERE [NomeContador] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Cadastro Ruas] WHERE [BAIRRO] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [CFOP] WHERE [Nome CFOP] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Nome Conta] LIKE 'TESTE I27%'")
@@ -234,6 +235,19 @@ Public Class CadastrosTests
         Assert.Equal("DAS FLORES", CStr(linha.Rows(0)("NOME_RUA")))
         Assert.Equal("40000000", CStr(linha.Rows(0)("CEP")))
         Assert.Equal(7.5D, CDec(linha.Rows(0)("Taxa de Entrega")))
+    End Sub
+
+    ' J-054-13 Cadastros ▸ Contabilistas: a new accountant is saved with CRC and CPF; a wrong CPF
+    ' is refused with the screen's message
+    <Fact>
+    Public Sub ContabilistaNovoGravadoECpfInvalidoRecusado()
+        Dim recusa = Novo(Of FRM_Cadastro_Contador)(Sub() FuncoesDados.TelaCadastroContadores(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtCRC", "I27-001"}, {"txtNomeContador", "TESTE I27 CONTADOR"}, {"txtCPF", "52998224700"}})
+        Assert.Contains("CPF Inválido. Verifique os valores digitados!", recusa)
+        Dim mensagens = Novo(Of FRM_Cadastro_Contador)(Sub() FuncoesDados.TelaCadastroContadores(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtCRC", "I27-001"}, {"txtNomeContador", "TESTE I27 CONTADOR"}, {"txtCPF", "52998224725"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("nválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal("I27-001", CStr(Ambiente.Consulta("SELECT [CRC] FROM [Contadores] WHERE [NomeContador] = 'TESTE I27 CONTADOR'").Rows(0)(0)))
     End Sub
 
 End Class
