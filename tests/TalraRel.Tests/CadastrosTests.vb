@@ -21,6 +21,7 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Bairros] WHERE [Bairro] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9127")
         Ambiente.Consulta("DELETE FROM [Contadores] WHERE [NomeContador] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Cadastro Ruas] WHERE [BAIRRO] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [CFOP] WHERE [Nome CFOP] LIKE 'TESTE I27%'")
@@ -248,6 +249,27 @@ Public Class CadastrosTests
             New Dictionary(Of String, String) From {{"txtCRC", "I27-001"}, {"txtNomeContador", "TESTE I27 CONTADOR"}, {"txtCPF", "52998224725"}})
         Assert.True(Not mensagens.Any(Function(m) m.Contains("nválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
         Assert.Equal("I27-001", CStr(Ambiente.Consulta("SELECT [CRC] FROM [Contadores] WHERE [NomeContador] = 'TESTE I27 CONTADOR'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-19 Cadastros ▸ Funcionários: a new employee is saved with the code as password, as the
+    ' screen then tells
+    <Fact>
+    Public Sub FuncionarioNovoGravadoComSenhaDoCodigo()
+        Ambiente.Consulta("INSERT INTO [IBGE Municipio] ([CODIGO IBGE], [MUNICIPIO]) VALUES (2999127, 'TESTE I27 CIDADE')")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Funcionarios)(
+            Sub() FuncoesDados.TelaCadastroFuncionarios(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "YesGravando")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtCodigoFuncionario"), Control).Text = "9127"
+                CType(Tela.Membro(t, "txtNomeFuncionario"), Control).Text = "TESTE I27 GARCOM"
+                CType(Tela.Membro(t, "cbEstado"), ComboBox).SelectedValue = 29
+                CType(Tela.Membro(t, "cbCidade"), ComboBox).SelectedValue = 2999127
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(mensagens.Any(Function(m) m.StartsWith("A senha do novo funcionário cadastrado é igual ao código")), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 9127")
+        ' the library writes text fields upper-cased (C_strCampo), the encrypted password too
+        Assert.Equal(UCase(ComSEG.CriptografaMisterChef("9127", True)), CStr(linha.Rows(0)("Senha")))
     End Sub
 
 End Class
