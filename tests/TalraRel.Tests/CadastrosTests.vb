@@ -21,6 +21,7 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Bairros] WHERE [Bairro] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Descontos Tipos] WHERE [Nome Desconto] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9127")
         Ambiente.Consulta("DELETE FROM [Contadores] WHERE [NomeContador] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Cadastro Ruas] WHERE [BAIRRO] LIKE 'TESTE I27%'")
@@ -270,6 +271,15 @@ Public Class CadastrosTests
         Dim linha = Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 9127")
         ' the library writes text fields upper-cased (C_strCampo), the encrypted password too
         Assert.Equal(UCase(ComSEG.CriptografaMisterChef("9127", True)), CStr(linha.Rows(0)("Senha")))
+    End Sub
+
+    ' J-054-16 Cadastros ▸ Descontos: a new discount type is saved with its value
+    <Fact>
+    Public Sub DescontoNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_Desconto)(Sub() FuncoesDados.TelaCadastroDesconto(False, False), "FrmGravando",
+            New Dictionary(Of String, String) From {{"txtNomeDesconto", "TESTE I27 DESCONTO"}, {"txtValorDesconto", "10,00"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(10D, CDec(Ambiente.Consulta("SELECT [Valor Desconto] FROM [Descontos Tipos] WHERE [Nome Desconto] = 'TESTE I27 DESCONTO'").Rows(0)(0)))
     End Sub
 
 End Class
