@@ -21,6 +21,7 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Bairros] WHERE [Bairro] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Plano de Contas] WHERE [Nome Conta] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Descontos Tipos] WHERE [Nome Desconto] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9127")
         Ambiente.Consulta("DELETE FROM [Contadores] WHERE [NomeContador] LIKE 'TESTE I27%'")
@@ -280,6 +281,15 @@ Public Class CadastrosTests
             New Dictionary(Of String, String) From {{"txtNomeDesconto", "TESTE I27 DESCONTO"}, {"txtValorDesconto", "10,00"}})
         Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
         Assert.Equal(10D, CDec(Ambiente.Consulta("SELECT [Valor Desconto] FROM [Descontos Tipos] WHERE [Nome Desconto] = 'TESTE I27 DESCONTO'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-27 Cadastros ▸ Plano de Contas: a new account of plan 1 is saved with its expected value
+    <Fact>
+    Public Sub PlanoDeContasNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_Plano_Contas)(Sub() FuncoesDados.TelaCadastroPlanoContas(False, False), "ComGravacao",
+            New Dictionary(Of String, String) From {{"txtNomePlano", "TESTE I27 ALUGUEL"}, {"txt1ou2", "1"}, {"txtEsperado", "1500"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(1, Ambiente.Consulta("SELECT [Número Plano] FROM [Plano de Contas] WHERE [Nome Conta] = 'TESTE I27 ALUGUEL'").Rows.Count)
     End Sub
 
 End Class
