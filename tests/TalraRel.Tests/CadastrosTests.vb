@@ -21,6 +21,8 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Bairros] WHERE [Bairro] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Estoque Terminais] WHERE [Código Estoque] = 99127")
+        Ambiente.Consulta("DELETE FROM [Estoque Cadastro] WHERE [Código Estoque] = 99127")
         Ambiente.Consulta("DELETE FROM [Plano de Contas] WHERE [Nome Conta] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Descontos Tipos] WHERE [Nome Desconto] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9127")
@@ -290,6 +292,25 @@ Public Class CadastrosTests
             New Dictionary(Of String, String) From {{"txtNomePlano", "TESTE I27 ALUGUEL"}, {"txt1ou2", "1"}, {"txtEsperado", "1500"}})
         Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
         Assert.Equal(1, Ambiente.Consulta("SELECT [Número Plano] FROM [Plano de Contas] WHERE [Nome Conta] = 'TESTE I27 ALUGUEL'").Rows.Count)
+    End Sub
+
+    ' J-054-39 Cadastros ▸ Terminais x Estoque: a terminal's production point is tied to a stock location
+    <Fact>
+    Public Sub TerminalEstoqueNovoGravado()
+        Ambiente.Consulta("INSERT INTO [Estoque Cadastro] ([Código Estoque], [Nome Estoque], [Loja]) VALUES (99127, 'TESTE I27 DEPOSITO', 1)")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Estoque_Terminais)(
+            Sub() FuncoesDados.TelaCadastroTerminaisEstoque(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtTerminal"), Control).Text = "91"
+                CType(Tela.Membro(t, "cbPontoProducao"), ComboBox).SelectedItem = "COZINHA"
+                Dim estoque = CType(Tela.Membro(t, "cbEstoque"), ComboBox)
+                estoque.SelectedIndex = estoque.FindStringExact("TESTE I27 DEPOSITO")
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [Local Produção], [Loja] FROM [Estoque Terminais] WHERE [Terminal] = 91 AND [Código Estoque] = 99127")
+        Assert.Equal("COZINHA", CStr(linha.Rows(0)("Local Produção")))
     End Sub
 
 End Class
