@@ -3144,10 +3144,23 @@ CREATE TABLE [Fechamentos Recebidos] (
 )
 GO
 CREATE TABLE [FidelidadeMensagemSaldo] (
+[PrimeiraParteMensagem] varchar(255) NULL,
+[SegundaParteMensagem] varchar(255) NULL,
+[TerceiraParteMensagem] varchar(255) NULL,
+[MensagemRodape] varchar(255) NULL,
 [CodigoLoja] int NULL
 )
 GO
 CREATE TABLE [FidelidadeOferta] (
+[ID] uniqueidentifier NULL,
+[CodigoProduto] decimal(18,4) NULL,
+[DescricaoOferta] varchar(255) NULL,
+[PontoTroca] int NULL,
+[DataInicioOferta] datetime NULL,
+[DataFimOferta] datetime NULL,
+[DescontoTroca] decimal(18,4) NULL,
+[ValorTroca] decimal(18,4) NULL,
+[TipoOferta] int NULL,
 [CodigoLoja] int NULL
 )
 GO

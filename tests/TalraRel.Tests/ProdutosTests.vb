@@ -23,6 +23,8 @@ Public Class ProdutosTests
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Codigo)
         Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Unidades] WHERE [descricao] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [FidelidadeOferta] WHERE [DescricaoOferta] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [FidelidadeMensagemSaldo] WHERE [MensagemRodape] LIKE 'TESTE I27%'")
     End Sub
 
     Private Shared Sub Escreve(ByVal o As Object, ByVal nome As String, ByVal texto As String)
@@ -97,6 +99,26 @@ Public Class ProdutosTests
             End Sub)
         Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
         Assert.Equal("I27", CStr(Ambiente.Consulta("SELECT [unidade] FROM [Unidades] WHERE [descricao] = 'TESTE I27 UNIDADE'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-36 Produtos ▸ Fidelidade Web: the store's offers and balance message are saved; an offer
+    ' without points is refused with the screen's message
+    <Fact>
+    Public Sub FidelidadeWebOfertaGravada()
+        Dim oferta = Sub(t As FRM_CadastroFidelidadeWeb, pontos As Integer)
+                         Dim ofertas = CType(Tela.Membro(t, "Ofertas"), DataTable)
+                         ofertas.Rows.Add(DBNull.Value, 0, "TESTE I27 OFERTA", pontos, Today, Today.AddDays(30), 10, 0, CInt(EnumFidelidadeWeb.eTipoOferta.Desconto))
+                         CType(Tela.Membro(t, "txtMensagemRodape"), Control).Text = "TESTE I27 OBRIGADO"
+                         CType(Tela.Membro(t, "btnGravar"), Button).PerformClick()
+                     End Sub
+        Dim recusa = Tela.Abre(Of FRM_CadastroFidelidadeWeb)(Sub() FuncoesDados.TelaCadastroFidelidadeWeb(False, False), Sub(t) oferta(t, 0))
+        Assert.Equal({"Oferta TESTE I27 OFERTA: informe os pontos de troca!"}, recusa)
+        Dim mensagens = Tela.Abre(Of FRM_CadastroFidelidadeWeb)(Sub() FuncoesDados.TelaCadastroFidelidadeWeb(False, False), Sub(t) oferta(t, 100))
+        Assert.Empty(mensagens)
+        Dim linha = Ambiente.Consulta("SELECT [PontoTroca], [DescontoTroca], [CodigoLoja] FROM [FidelidadeOferta] WHERE [DescricaoOferta] = 'TESTE I27 OFERTA'")
+        Assert.Equal(100, CInt(linha.Rows(0)("PontoTroca")))
+        Assert.Equal(1, CInt(linha.Rows(0)("CodigoLoja")))
+        Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [FidelidadeMensagemSaldo] WHERE [MensagemRodape] = 'TESTE I27 OBRIGADO' AND [CodigoLoja] = 1").Rows.Count)
     End Sub
 
 End Class
