@@ -21,6 +21,7 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Bairros] WHERE [Bairro] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [TipoNota] WHERE [Descricao] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Estoque Terminais] WHERE [Código Estoque] = 99127")
         Ambiente.Consulta("DELETE FROM [Estoque Cadastro] WHERE [Código Estoque] = 99127")
         Ambiente.Consulta("DELETE FROM [Plano de Contas] WHERE [Nome Conta] LIKE 'TESTE I27%'")
@@ -311,6 +312,24 @@ Public Class CadastrosTests
         Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
         Dim linha = Ambiente.Consulta("SELECT [Local Produção], [Loja] FROM [Estoque Terminais] WHERE [Terminal] = 91 AND [Código Estoque] = 99127")
         Assert.Equal("COZINHA", CStr(linha.Rows(0)("Local Produção")))
+    End Sub
+
+    ' J-054-41 Cadastros ▸ Tipo de Nota: a new outgoing invoice type that moves stock is saved
+    <Fact>
+    Public Sub TipoNotaNovoGravado()
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Tipo_Nota)(
+            Sub() FuncoesDados.TelaCadastroTipoNota(False, False),
+            Sub(t)
+                CType(Tela.Membro(t, "btnNovo"), Button).PerformClick()
+                CType(Tela.Membro(t, "txtDescricao"), Control).Text = "TESTE I27 VENDA"
+                CType(Tela.Membro(t, "chkSaida"), CheckBox).Checked = True
+                CType(Tela.Membro(t, "chkControlaEstoque"), CheckBox).Checked = True
+                CType(Tela.Membro(t, "btnGravar"), Button).PerformClick()
+            End Sub)
+        Assert.Empty(mensagens)
+        Dim linha = Ambiente.Consulta("SELECT [Saida], [ControlaEstoque] FROM [TipoNota] WHERE [Descricao] = 'TESTE I27 VENDA'")
+        Assert.Equal(1D, CDec(linha.Rows(0)("Saida")))
+        Assert.True(CBool(linha.Rows(0)("ControlaEstoque")))
     End Sub
 
 End Class
