@@ -21,6 +21,7 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Bairros] WHERE [Bairro] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [TipoNota] WHERE [Descricao] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Estoque Terminais] WHERE [Código Estoque] = 99127")
         Ambiente.Consulta("DELETE FROM [Estoque Cadastro] WHERE [Código Estoque] = 99127")
@@ -330,6 +331,18 @@ Public Class CadastrosTests
         Dim linha = Ambiente.Consulta("SELECT [Saida], [ControlaEstoque] FROM [TipoNota] WHERE [Descricao] = 'TESTE I27 VENDA'")
         Assert.Equal(1D, CDec(linha.Rows(0)("Saida")))
         Assert.True(CBool(linha.Rows(0)("ControlaEstoque")))
+    End Sub
+
+    ' J-054-11 Cadastros ▸ Contas a Pagar: a new bill with its creditor, dates, value and accounts is saved
+    <Fact>
+    Public Sub ContaPagarNovaGravada()
+        Dim mensagens = Novo(Of FRM_Cadastro_Contas_Pagar)(Sub() FuncoesDados.TelaCadastroContasPagar(False, False), "EmGravando",
+            New Dictionary(Of String, String) From {{"txtCredor", "TESTE I27 FORNECEDOR"}, {"txtDataEmissao", Today.ToString("dd/MM/yyyy")},
+                {"txtDataVcto", Today.AddDays(10).ToString("dd/MM/yyyy")}, {"txtValor", "250,00"}, {"txtPlanoContas1", "DESPESAS"}, {"txtPlanoContas2", "ALUGUEL"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválid") OrElse m.Contains("Comando") OrElse m.Contains("Erro")), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT * FROM [Contas a Pagar] WHERE [Credor] = 'TESTE I27 FORNECEDOR'")
+        Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal(250D, CDec(linha.Rows(0)("Valor")))
     End Sub
 
 End Class
