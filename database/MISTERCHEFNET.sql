@@ -386,7 +386,7 @@ CREATE TABLE [Cadastro Ruas] (
 [NOME_RUA] varchar(100) NULL,
 [Observação] varchar(255) NULL,
 [Operador] varchar(100) NULL,
-[TIPO] int NULL,
+[TIPO] varchar(100) NULL,
 [Taxa de Entrega] decimal(18,4) NULL,
 [UF] varchar(2) NULL,
 [IBGE Cidade] varchar(100) NULL,
@@ -3180,10 +3180,23 @@ CREATE TABLE [Fechamentos Recebidos] (
 )
 GO
 CREATE TABLE [FidelidadeMensagemSaldo] (
+[PrimeiraParteMensagem] varchar(255) NULL,
+[SegundaParteMensagem] varchar(255) NULL,
+[TerceiraParteMensagem] varchar(255) NULL,
+[MensagemRodape] varchar(255) NULL,
 [CodigoLoja] int NULL
 )
 GO
 CREATE TABLE [FidelidadeOferta] (
+[ID] uniqueidentifier NULL,
+[CodigoProduto] decimal(18,4) NULL,
+[DescricaoOferta] varchar(255) NULL,
+[PontoTroca] int NULL,
+[DataInicioOferta] datetime NULL,
+[DataFimOferta] datetime NULL,
+[DescontoTroca] decimal(18,4) NULL,
+[ValorTroca] decimal(18,4) NULL,
+[TipoOferta] int NULL,
 [CodigoLoja] int NULL
 )
 GO
@@ -6678,26 +6691,32 @@ AS
 SELECT * FROM [Cadastro Ruas]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Inserir_Registro]
-@RD_ColReg varchar(255) = NULL,
-@C_Texto varchar(255) = NULL,
-@C_Texto2 varchar(255) = NULL,
-@C_Texto3 varchar(255) = NULL,
-@C_Texto4 varchar(255) = NULL,
-@C_Texto5 varchar(255) = NULL,
-@RD_ColReg2 varchar(255) = NULL,
-@C_Texto6 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@CEP varchar(10) = NULL,
+@NomeRua varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Tipo varchar(100) = NULL,
+@UF varchar(2) = NULL,
+@TaxaEntrega decimal(18,4) = NULL,
+@Observacao varchar(255) = NULL,
+@Operador varchar(100) = NULL,
+-- two flags the screen passes as False; nothing reads them
 @p10 bit = NULL,
 @p11 bit = NULL,
-@null varchar(255) = NULL,
-@null2 varchar(255) = NULL
+@IBGECidade varchar(100) = NULL,
+@IBGEUF varchar(2) = NULL
 AS
-INSERT INTO [Cadastro Ruas] ([RD ColReg], [C Texto], [Operador], [null]) VALUES (@RD_ColReg, @C_Texto, @Operador, @null)
+INSERT INTO [Cadastro Ruas] ([BAIRRO], [CEP], [NOME_RUA], [CIDADE], [TIPO], [UF], [Taxa de Entrega], [Observação], [Operador], [IBGE Cidade], [IBGE UF])
+VALUES (@Bairro, @CEP, @NomeRua, @Cidade, @Tipo, @UF, @TaxaEntrega, @Observacao, @Operador, @IBGECidade, @IBGEUF)
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Seleciona_Registro]
-@Codigo float = NULL
+@Codigo float = NULL,
+@Maximo bit = 0
 AS
-SELECT * FROM [Cadastro Ruas] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+-- @Maximo 1: the street saved last
+SELECT * FROM [Cadastro Ruas]
+WHERE (ISNULL(@Maximo, 0) = 0 AND [Contador] = @Codigo)
+   OR (@Maximo = 1 AND [Contador] = (SELECT MAX([Contador]) FROM [Cadastro Ruas]))
 GO
 CREATE PROCEDURE [Caixa_XML_Enviado_Insert]
 @Envio datetime = NULL,
@@ -10437,41 +10456,46 @@ WHERE [Loja] = @Loja AND [Nome Funcionário] LIKE @BuscaRapida
 ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Inserir_Registro_01_26]
-@STR varchar(255) = NULL,
-@STR2 varchar(255) = NULL,
-@STR3 varchar(255) = NULL,
-@STR4 varchar(255) = NULL,
-@STR5 varchar(255) = NULL,
-@STR6 varchar(255) = NULL,
-@STR7 varchar(255) = NULL,
-@STR8 varchar(255) = NULL,
-@STR9 varchar(255) = NULL,
-@STR10 varchar(255) = NULL,
-@STR11 varchar(255) = NULL,
-@STR12 varchar(255) = NULL,
-@STR13 varchar(255) = NULL,
-@STR14 varchar(255) = NULL,
-@STR15 varchar(255) = NULL,
-@STR16 varchar(255) = NULL,
-@STR17 varchar(255) = NULL,
-@STR18 varchar(255) = NULL,
-@STR19 varchar(255) = NULL,
-@STR20 varchar(255) = NULL,
-@STR21 varchar(255) = NULL,
-@STR22 varchar(255) = NULL,
-@STR23 varchar(255) = NULL,
-@STR24 varchar(255) = NULL,
-@STR25 varchar(255) = NULL,
+@Codigo int = NULL,
+@Nome varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@Telefone varchar(20) = NULL,
+@CarteiraProfissional varchar(100) = NULL,
+@CPF varchar(20) = NULL,
+@Setor varchar(100) = NULL,
+@Cargo varchar(100) = NULL,
+@RG varchar(20) = NULL,
+@DataNascimento datetime = NULL,
+@DataAdmissao datetime = NULL,
+@DataDemissao datetime = NULL,
+@Habilitado bit = NULL,
+@Observacao varchar(255) = NULL,
+@Senha varchar(100) = NULL,
+@Comissao varchar(100) = NULL,
+@Tablita bit = NULL,
+@MaoTouch varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Loja int = NULL,
 @ChkPerfil bit = NULL,
-@STR26 varchar(255) = NULL,
-@STR27 varchar(255) = NULL,
-@STR28 varchar(255) = NULL,
-@STR29 varchar(255) = NULL,
-@STR30 varchar(255) = NULL,
-@STR31 varchar(255) = NULL,
+@Perfil int = NULL,
+@Repique varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado decimal(18,4) = NULL,
+@Numero int = NULL,
+@Complemento varchar(255) = NULL,
 @Agente bit = NULL
 AS
-INSERT INTO [Funcionários] ([Agente]) VALUES (@Agente)
+INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Operador], [Data Atualização], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [Telefone],
+  [Carteira Profissional], [CPF], [Setor], [Cargo], [RG], [Data Nascimento], [Data Admissão], [Data Demissão], [Habilitado], [Observação], [Senha], [Comissão],
+  [Tablita], [Mão Touch Screen], [DDD], [Loja], [Perfil], [Membro de Perfil], [Repique], [IBGE Cidade], [IBGE Estado], [Numero], [Complemento], [Agente])
+VALUES (@Codigo, @Nome, @Operador, GETDATE(), @Endereco, @Bairro, @Cidade, @Estado, @CEP, @Telefone,
+  @CarteiraProfissional, @CPF, @Setor, @Cargo, @RG, @DataNascimento, @DataAdmissao, @DataDemissao, @Habilitado, @Observacao, @Senha, @Comissao,
+  @Tablita, @MaoTouch, @DDD, @Loja, @ChkPerfil, @Perfil, @Repique, @IBGECidade, @IBGEEstado, @Numero, @Complemento, @Agente)
 GO
 CREATE PROCEDURE [Funcionarios_Seleciona_Registro]
 @CodigoFuncionario int = NULL,

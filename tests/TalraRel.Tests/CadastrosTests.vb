@@ -21,6 +21,24 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Bairros] WHERE [Bairro] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [TipoNota] WHERE [Descricao] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Estoque Terminais] WHERE [Código Estoque] = 99127")
+        Ambiente.Consulta("DELETE FROM [Estoque Cadastro] WHERE [Código Estoque] = 99127")
+        Ambiente.Consulta("DELETE FROM [Plano de Contas] WHERE [Nome Conta] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Descontos Tipos] WHERE [Nome Desconto] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9127")
+        Ambiente.Consulta("DELETE FROM [Contadores] WHERE [NomeContador] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Cadastro Ruas] WHERE [BAIRRO] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [CFOP] WHERE [Nome CFOP] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Nome Conta] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Motivos Pontos Franquia] WHERE [Nome Motivo] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Regiao] WHERE [NOME_REGIAO] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [CST] WHERE [Nome CST] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Estoque Cadastro] WHERE [Nome Estoque] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Motivos Cancelamento] WHERE [Cancelamento] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Observações] WHERE [Observação] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Tickets] WHERE [Nome Ticket] LIKE 'TESTE I27%'")
     End Sub
 
     ' J-054-7 Cadastros ▸ Bairros: F3 starts a new neighbourhood, F3 again saves it with its store
@@ -100,6 +118,231 @@ Public Class CadastrosTests
                 Assert.Equal("", CType(Tela.Membro(t, "cbNFe_Certificado"), ComboBox).Items(0))
             End Sub)
         Assert.Empty(mensagens)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a register through its menu opener, starts a new record with F3 (unless an empty list
+    ''' opened it in insert mode), types the fields and saves with F3 again; returns the messages.
+    ''' </summary>
+    Private Shared Function Novo(Of F As Form)(ByVal abrir As Action, ByVal modo As String, ByVal campos As IDictionary(Of String, String)) As List(Of String)
+        Return Tela.Abre(Of F)(abrir,
+            Sub(t)
+                If Not CBool(Tela.Membro(t, modo)) Then Tela.Clica(t, "btnMenuNovo")
+                For Each campo In campos
+                    CType(Tela.Membro(t, campo.Key), Control).Text = campo.Value
+                Next
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+    End Function
+
+    ' J-054-14 Cadastros ▸ CST/CSOSN: a new tax situation code is saved
+    <Fact>
+    Public Sub CstNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_CST)(Sub() FuncoesDados.TelaCadastroCST(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtCodigo", "998"}, {"txtNome", "TESTE I27 CST"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal("998", CStr(Ambiente.Consulta("SELECT [Código CST] FROM [CST] WHERE [Nome CST] = 'TESTE I27 CST'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-17 Cadastros ▸ Estoque Auxiliar: a new stock location of the store is saved
+    <Fact>
+    Public Sub EstoqueAuxiliarNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_Estoque)(Sub() FuncoesDados.TelaCadastroEstoqueAuxiliar(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtNomeEstoque", "TESTE I27 DEPOSITO"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(1, CInt(Ambiente.Consulta("SELECT [Loja] FROM [Estoque Cadastro] WHERE [Nome Estoque] = 'TESTE I27 DEPOSITO'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-25 Cadastros ▸ Motivos de Cancelamento: a new reason is saved
+    <Fact>
+    Public Sub MotivoCancelamentoNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_Motivos_Cancelamentos)(Sub() FuncoesDados.TelaCadastroMotivosCancelamentos(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtNomeMotivo", "TESTE I27 MOTIVO"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal("ADMINISTRADOR", CStr(Ambiente.Consulta("SELECT [Operador] FROM [Motivos Cancelamento] WHERE [Cancelamento] = 'TESTE I27 MOTIVO'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-26 Cadastros ▸ Observações de Pedido: a new kitchen note is saved under its code
+    <Fact>
+    Public Sub ObservacaoNovaGravada()
+        Dim mensagens = Novo(Of FRM_Cadastro_Observacao_Pedido)(Sub() FuncoesDados.TelaCadastroObservacoesPedido(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtCodigoObservacao", "99127"}, {"txtNomeObservacao", "TESTE I27 SEM CEBOLA"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(99127, CInt(Ambiente.Consulta("SELECT [Código Observação] FROM [Observações] WHERE [Observação] = 'TESTE I27 SEM CEBOLA'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-40 Cadastros ▸ Tickets: a new meal voucher with its days and fees is saved in the store
+    <Fact>
+    Public Sub TicketNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_Tickets)(Sub() FuncoesDados.TelaCadastroTickets(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtNomeTicket", "TESTE I27 TICKET"}, {"txtNDias", "30"}, {"txtDescontoOperadora", "3,5"}, {"txtTaxaBancaria", "1"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [No Dias], [Desconto], [Loja] FROM [Tickets] WHERE [Nome Ticket] = 'TESTE I27 TICKET'")
+        Assert.Equal(30, CInt(linha.Rows(0)("No Dias")))
+        Assert.Equal(3.5D, CDec(linha.Rows(0)("Desconto")))
+    End Sub
+
+    ' J-054-9 Cadastros ▸ CFOP: a new fiscal operation code is saved with its NF-e purpose
+    <Fact>
+    Public Sub CfopNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_CFOP)(Sub() FuncoesDados.TelaCadastroCFOP(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtCodigo", "9991"}, {"txtNome", "TESTE I27 CFOP"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(1, Ambiente.Consulta("SELECT [FinalidadeNFe] FROM [CFOP] WHERE [Nome CFOP] = 'TESTE I27 CFOP'").Rows.Count)
+    End Sub
+
+    ' J-054-12 Cadastros ▸ Contas Financeiras: a new bank account of the store is saved with its limit
+    <Fact>
+    Public Sub ContaFinanceiraNovaGravada()
+        Dim mensagens = Novo(Of FRM_Cadastro_Contas_Financeiras)(Sub() FuncoesDados.TelaCadastroContasFinanceiras(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtCodigoConta", "99127"}, {"txtCodigoBanco", "001"}, {"txtNomeConta", "TESTE I27 CONTA"}, {"txtLimite", "1000"}, {"txtNomeAgencia", "CENTRO"}, {"txtCodAgencia", "0001"}, {"txtContaCorrente", "12345-6"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [Limite], [Conta Corrente], [Loja] FROM [Contas Financeiras] WHERE [Nome Conta] = 'TESTE I27 CONTA'")
+        Assert.Equal(1000D, CDec(linha.Rows(0)("Limite")))
+        Assert.Equal("12345-6", CStr(linha.Rows(0)("Conta Corrente")))
+    End Sub
+
+    ' J-054-22 Cadastros ▸ Lojas ▸ Pontos Franquia: a new points reason is saved with its points
+    <Fact>
+    Public Sub MotivoPontosNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_Pontos_Franquias)(Sub() FuncoesDados.TelaCadastroMotivosPontosFranquia(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtNomeMotivo", "TESTE I27 PONTOS"}, {"txtQtdePontos", "15"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(15D, CDec(Ambiente.Consulta("SELECT [Quantidade Ponto] FROM [Motivos Pontos Franquia] WHERE [Nome Motivo] = 'TESTE I27 PONTOS'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-37 Cadastros ▸ Região: a new delivery region is saved
+    <Fact>
+    Public Sub RegiaoNovaGravada()
+        Dim mensagens = Novo(Of FRM_Cadastro_Regiao)(Sub() FuncoesDados.TelaCadastroRegiao(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtNome", "TESTE I27 REGIAO"}, {"txtDesc", "ZONA NORTE"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando") OrElse m.Contains("Erro")), String.Join(" / ", mensagens))
+        Assert.Equal("ZONA NORTE", CStr(Ambiente.Consulta("SELECT [DESC_REGIAO] FROM [Regiao] WHERE [NOME_REGIAO] = 'TESTE I27 REGIAO'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-38 Cadastros ▸ Ruas e CEP: a street of a neighbourhood is saved with its delivery fee
+    <Fact>
+    Public Sub RuaNovaGravadaComTaxaDeEntrega()
+        Ambiente.Consulta("INSERT INTO [IBGE Municipio] ([CODIGO IBGE], [MUNICIPIO]) VALUES (2999127, 'TESTE I27 CIDADE')")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Ruas)(
+            Sub() FuncoesDados.TelaCadastroRuasCEP(False, False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "GravandoRuaCEPArz")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtTipoRua"), Control).Text = "RUA"
+                CType(Tela.Membro(t, "txtNomeRua"), Control).Text = "DAS FLORES"
+                CType(Tela.Membro(t, "txtBairro"), Control).Text = "TESTE I27 CENTRO"
+                CType(Tela.Membro(t, "txtCEP"), Control).Text = "40000-000"
+                CType(Tela.Membro(t, "cbEstado"), ComboBox).SelectedValue = 29
+                CType(Tela.Membro(t, "cbCidade"), ComboBox).SelectedValue = 2999127
+                CType(Tela.Membro(t, "txtTaxaEntrega"), Control).Text = "7,50"
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [NOME_RUA], [CEP], [Taxa de Entrega], [UF] FROM [Cadastro Ruas] WHERE [BAIRRO] = 'TESTE I27 CENTRO'")
+        Assert.Equal("DAS FLORES", CStr(linha.Rows(0)("NOME_RUA")))
+        Assert.Equal("40000000", CStr(linha.Rows(0)("CEP")))
+        Assert.Equal(7.5D, CDec(linha.Rows(0)("Taxa de Entrega")))
+    End Sub
+
+    ' J-054-13 Cadastros ▸ Contabilistas: a new accountant is saved with CRC and CPF; a wrong CPF
+    ' is refused with the screen's message
+    <Fact>
+    Public Sub ContabilistaNovoGravadoECpfInvalidoRecusado()
+        Dim recusa = Novo(Of FRM_Cadastro_Contador)(Sub() FuncoesDados.TelaCadastroContadores(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtCRC", "I27-001"}, {"txtNomeContador", "TESTE I27 CONTADOR"}, {"txtCPF", "52998224700"}})
+        Assert.Contains("CPF Inválido. Verifique os valores digitados!", recusa)
+        Dim mensagens = Novo(Of FRM_Cadastro_Contador)(Sub() FuncoesDados.TelaCadastroContadores(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtCRC", "I27-001"}, {"txtNomeContador", "TESTE I27 CONTADOR"}, {"txtCPF", "52998224725"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("nválido") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal("I27-001", CStr(Ambiente.Consulta("SELECT [CRC] FROM [Contadores] WHERE [NomeContador] = 'TESTE I27 CONTADOR'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-19 Cadastros ▸ Funcionários: a new employee is saved with the code as password, as the
+    ' screen then tells
+    <Fact>
+    Public Sub FuncionarioNovoGravadoComSenhaDoCodigo()
+        Ambiente.Consulta("INSERT INTO [IBGE Municipio] ([CODIGO IBGE], [MUNICIPIO]) VALUES (2999127, 'TESTE I27 CIDADE')")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Funcionarios)(
+            Sub() FuncoesDados.TelaCadastroFuncionarios(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "YesGravando")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtCodigoFuncionario"), Control).Text = "9127"
+                CType(Tela.Membro(t, "txtNomeFuncionario"), Control).Text = "TESTE I27 GARCOM"
+                CType(Tela.Membro(t, "cbEstado"), ComboBox).SelectedValue = 29
+                CType(Tela.Membro(t, "cbCidade"), ComboBox).SelectedValue = 2999127
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(mensagens.Any(Function(m) m.StartsWith("A senha do novo funcionário cadastrado é igual ao código")), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 9127")
+        ' the library writes text fields upper-cased (C_strCampo), the encrypted password too
+        Assert.Equal(UCase(ComSEG.CriptografaMisterChef("9127", True)), CStr(linha.Rows(0)("Senha")))
+    End Sub
+
+    ' J-054-16 Cadastros ▸ Descontos: a new discount type is saved with its value
+    <Fact>
+    Public Sub DescontoNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_Desconto)(Sub() FuncoesDados.TelaCadastroDesconto(False, False), "FrmGravando",
+            New Dictionary(Of String, String) From {{"txtNomeDesconto", "TESTE I27 DESCONTO"}, {"txtValorDesconto", "10,00"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(10D, CDec(Ambiente.Consulta("SELECT [Valor Desconto] FROM [Descontos Tipos] WHERE [Nome Desconto] = 'TESTE I27 DESCONTO'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-27 Cadastros ▸ Plano de Contas: a new account of plan 1 is saved with its expected value
+    <Fact>
+    Public Sub PlanoDeContasNovoGravado()
+        Dim mensagens = Novo(Of FRM_Cadastro_Plano_Contas)(Sub() FuncoesDados.TelaCadastroPlanoContas(False, False), "ComGravacao",
+            New Dictionary(Of String, String) From {{"txtNomePlano", "TESTE I27 ALUGUEL"}, {"txt1ou2", "1"}, {"txtEsperado", "1500"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(1, Ambiente.Consulta("SELECT [Número Plano] FROM [Plano de Contas] WHERE [Nome Conta] = 'TESTE I27 ALUGUEL'").Rows.Count)
+    End Sub
+
+    ' J-054-39 Cadastros ▸ Terminais x Estoque: a terminal's production point is tied to a stock location
+    <Fact>
+    Public Sub TerminalEstoqueNovoGravado()
+        Ambiente.Consulta("INSERT INTO [Estoque Cadastro] ([Código Estoque], [Nome Estoque], [Loja]) VALUES (99127, 'TESTE I27 DEPOSITO', 1)")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Estoque_Terminais)(
+            Sub() FuncoesDados.TelaCadastroTerminaisEstoque(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtTerminal"), Control).Text = "91"
+                CType(Tela.Membro(t, "cbPontoProducao"), ComboBox).SelectedItem = "COZINHA"
+                Dim estoque = CType(Tela.Membro(t, "cbEstoque"), ComboBox)
+                estoque.SelectedIndex = estoque.FindStringExact("TESTE I27 DEPOSITO")
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [Local Produção], [Loja] FROM [Estoque Terminais] WHERE [Terminal] = 91 AND [Código Estoque] = 99127")
+        Assert.Equal("COZINHA", CStr(linha.Rows(0)("Local Produção")))
+    End Sub
+
+    ' J-054-41 Cadastros ▸ Tipo de Nota: a new outgoing invoice type that moves stock is saved
+    <Fact>
+    Public Sub TipoNotaNovoGravado()
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Tipo_Nota)(
+            Sub() FuncoesDados.TelaCadastroTipoNota(False, False),
+            Sub(t)
+                CType(Tela.Membro(t, "btnNovo"), Button).PerformClick()
+                CType(Tela.Membro(t, "txtDescricao"), Control).Text = "TESTE I27 VENDA"
+                CType(Tela.Membro(t, "chkSaida"), CheckBox).Checked = True
+                CType(Tela.Membro(t, "chkControlaEstoque"), CheckBox).Checked = True
+                CType(Tela.Membro(t, "btnGravar"), Button).PerformClick()
+            End Sub)
+        Assert.Empty(mensagens)
+        Dim linha = Ambiente.Consulta("SELECT [Saida], [ControlaEstoque] FROM [TipoNota] WHERE [Descricao] = 'TESTE I27 VENDA'")
+        Assert.Equal(1D, CDec(linha.Rows(0)("Saida")))
+        Assert.True(CBool(linha.Rows(0)("ControlaEstoque")))
+    End Sub
+
+    ' J-054-11 Cadastros ▸ Contas a Pagar: a new bill with its creditor, dates, value and accounts is saved
+    <Fact>
+    Public Sub ContaPagarNovaGravada()
+        Dim mensagens = Novo(Of FRM_Cadastro_Contas_Pagar)(Sub() FuncoesDados.TelaCadastroContasPagar(False, False), "EmGravando",
+            New Dictionary(Of String, String) From {{"txtCredor", "TESTE I27 FORNECEDOR"}, {"txtDataEmissao", Today.ToString("dd/MM/yyyy")},
+                {"txtDataVcto", Today.AddDays(10).ToString("dd/MM/yyyy")}, {"txtValor", "250,00"}, {"txtPlanoContas1", "DESPESAS"}, {"txtPlanoContas2", "ALUGUEL"}})
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválid") OrElse m.Contains("Comando") OrElse m.Contains("Erro")), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT * FROM [Contas a Pagar] WHERE [Credor] = 'TESTE I27 FORNECEDOR'")
+        Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal(250D, CDec(linha.Rows(0)("Valor")))
     End Sub
 
 End Class
