@@ -94,3 +94,24 @@ SELECT ISNULL((SELECT SUM([Troco]) FROM [Abertura Caixa] WHERE [Data/Hora Fecham
  + ISNULL((SELECT SUM(CASE WHEN [Tipo Pagamento] = 'DINHEIRO' THEN [Valor Líquido] WHEN [Tipo Pagamento] = 'SANGRIA DINHEIRO' THEN -[Valor Líquido] ELSE 0 END) FROM [Recebimentos]
    WHERE [Data] >= (SELECT MIN([Data/Hora Abertura]) FROM [Abertura Caixa] WHERE [Data/Hora Fechamento] IS NULL)), 0) AS [Saldo Caixa]
 GO
+CREATE PROCEDURE [PEDIDO_ATUALIZA_DADOS_CAIXA]
+@Loja int = NULL,
+@Caixa int = NULL,
+@Fechamento int = NULL
+AS
+-- the orders received at the register since its last closing get the closing's number
+UPDATE [pedido] SET [Nº Fechamento] = @Fechamento WHERE [Código Loja] = @Loja AND [Nº Caixa] = @Caixa AND [Nº Fechamento] IS NULL
+GO
+CREATE PROCEDURE [Seleciona_Produtos_Compostos_Agrupados]
+AS
+-- the register's composed items sold and not yet taken from stock, per product, with the period of its opening
+SELECT P.[Código Produto], SUM(P.[Quantidade]) AS [Quantidade], ISNULL(MAX(A.[Período Abertura]), '') AS [Período], MAX(P.[Data Caixa]) AS [Data Caixa]
+FROM [Produto Local] P LEFT JOIN [Abertura Caixa] A ON A.[Data/Hora Fechamento] IS NULL
+WHERE P.[Composição] = 1 AND ISNULL(P.[Baixa de Estoque], 0) = 0
+GROUP BY P.[Código Produto]
+GO
+CREATE PROCEDURE [Fita_Caixa_Seleciona_Zera_Caixa]
+AS
+-- the closing being made (not yet finalised), whose totals the closing tape prints
+SELECT TOP 1 * FROM [Fechamento de Caixa] WHERE ISNULL([Finalizado], 0) = 0 ORDER BY [Contador] DESC
+GO

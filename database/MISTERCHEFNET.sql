@@ -1,5 +1,6 @@
 CREATE TABLE [Abertura Caixa] (
 [Data/Hora Abertura] datetime NULL,
+[Saldo Atual] decimal(18,4) NULL,
 [Troco] decimal(18,4) NULL,
 [Operador Abertura] varchar(100) NULL,
 [Período Abertura] varchar(100) NULL,
@@ -2578,6 +2579,8 @@ CREATE TABLE [ECF Log] (
 GO
 CREATE TABLE [ECF Log Local] (
 [CCF] int NULL,
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [NFCe] bit NULL DEFAULT 0,
 [Num_Serie_NF] decimal(18,4) NULL,
 [Nº Loja] int NULL,
@@ -3042,6 +3045,7 @@ CREATE TABLE [FaseConsumoMesa] (
 GO
 CREATE TABLE [Fechamento de Caixa] (
 [Data/Hora Abertura] datetime NULL,
+[Nº Fechamento] int NULL,
 [Período Abertura] varchar(100) NULL,
 [Nº Caixa] int NULL,
 [Loja] int NULL,
@@ -5318,6 +5322,8 @@ CREATE TABLE [Produto Cortesia Cliente] (
 GO
 CREATE TABLE [Produto Local] (
 [Código Produto] float NULL,
+[Nº Terminal] int NULL,
+[Local Impressão] varchar(100) NULL,
 [Nome Produto] varchar(100) NULL,
 [Preço] decimal(18,4) NULL,
 [Tributo] decimal(18,4) NULL,
@@ -5622,8 +5628,21 @@ CREATE TABLE [RetornosSAT] (
 )
 GO
 CREATE TABLE [Sangrias Local] (
-[Tipo Pagamento] int NULL,
+[Data/Hora] datetime NULL,
+[Valor] decimal(18,4) NULL,
+[Tipo Pagamento] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Operador] varchar(100) NULL,
+[Período] varchar(100) NULL,
 [Código Loja] int NULL,
+[Nº Caixa] int NULL,
+[Data Caixa] datetime NULL,
+[COO] int NULL,
+[Tela] varchar(100) NULL,
+[Data Movimento ECF] datetime NULL,
+[Número ECF] varchar(100) NULL,
+[Série ECF] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
 [Marcar] bit NULL DEFAULT 0
 )
 GO
@@ -6278,7 +6297,7 @@ CREATE PROCEDURE [Abertura_Caixa_Inserir]
 @Nº_Caixa int = NULL,
 @NomePC varchar(255) = NULL
 AS
-INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa], [Nome Caixa]) VALUES (@Abertura, @Troco, @Operador, @Periodo, @Nº_Caixa, @NomePC)
+INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Saldo Atual], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa], [Nome Caixa]) VALUES (@Abertura, @Saldo, @Troco, @Operador, @Periodo, @Nº_Caixa, @NomePC)
 GO
 CREATE PROCEDURE [Abertura_Caixa_Seleciona_Saldo]
 @CaixaNumero decimal(18,4) = NULL,
@@ -6424,14 +6443,17 @@ SELECT * FROM [Estoque] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Códig
 GO
 CREATE PROCEDURE [Baixa_Estoque_Seleciona_Produtos_Agrupados]
 AS
-SELECT * FROM [Estoque]
+-- the register's items sold and not yet taken from stock, per product, terminal and print place
+SELECT [Código Produto], SUM([Quantidade]) AS [Quantidade], [Nº Terminal], [Local Impressão], MAX([Data Caixa]) AS [Data Caixa], [Composição]
+FROM [Produto Local] WHERE ISNULL([Baixa de Estoque], 0) = 0
+GROUP BY [Código Produto], [Nº Terminal], [Local Impressão], [Composição]
 GO
 CREATE PROCEDURE [Baixa_Estoque_True_Agrupados]
-@Comando varchar(255) = NULL,
+@Comando float = NULL,
 @Terminal int = NULL,
 @Impressão varchar(255) = NULL
 AS
-SELECT * FROM [Estoque]
+UPDATE [Produto Local] SET [Baixa de Estoque] = 1 WHERE [Código Produto] = @Comando AND ISNULL([Nº Terminal], 0) = ISNULL(@Terminal, 0) AND ISNULL([Local Impressão], '') = ISNULL(@Impressão, '')
 GO
 CREATE PROCEDURE [Balcao_Pendente_Carrega_Grade]
 @Then varchar(255) = NULL
@@ -9784,7 +9806,7 @@ CREATE PROCEDURE [Fechamento_Caixa_Finalizar]
 @Data_Hora_Abertura datetime = NULL,
 @Fechamento decimal(18,4) = NULL
 AS
-SELECT * FROM [Fechamento de Caixa] WHERE (@Nº_Caixa IS NULL OR [Nº Caixa] = @Nº_Caixa)
+UPDATE [Fechamento de Caixa] SET [Finalizado] = 1 WHERE [Nº Caixa] = @Nº_Caixa AND [Data/Hora Abertura] = @Data_Hora_Abertura AND [Nº Fechamento] = @Fechamento
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir]
 @Caixa varchar(255) = NULL,
@@ -9805,7 +9827,7 @@ CREATE PROCEDURE [Fechamento_Caixa_Inserir]
 @Importado bit = NULL,
 @Finalizado bit = NULL
 AS
-INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Valor Total], [Loja], [Data Movimento], [Importado], [Finalizado]) VALUES (@Caixa, @Abertura, @Operador_Abertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @vlrTotal, @Loja, @Movimento, @Importado, @Finalizado)
+INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Nº Fechamento], [Valor Total], [Loja], [Data Movimento], [Importado], [Finalizado]) VALUES (@Caixa, @Abertura, @Operador_Abertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @Contador, @vlrTotal, @Loja, @Movimento, @Importado, @Finalizado)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir_Abertura]
 @Fechamento datetime = NULL,
@@ -9813,7 +9835,9 @@ CREATE PROCEDURE [Fechamento_Caixa_Inserir_Abertura]
 @NFechamento decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Fechamento de Caixa] ([Operador Fechamento], [Loja]) VALUES (@Operador_Fechamento, @Loja)
+-- the latest opening, the one the closing screen read, gets its closing
+UPDATE [Abertura Caixa] SET [Data/Hora Fechamento] = @Fechamento, [Operador Fechamento] = @Operador_Fechamento, [Nº Fechamento] = @NFechamento
+WHERE [Data/Hora Abertura] = (SELECT MAX([Data/Hora Abertura]) FROM [Abertura Caixa]) AND [Data/Hora Fechamento] IS NULL
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Limpa_Locais]
 AS
@@ -9821,11 +9845,18 @@ DELETE FROM [Fechamento de Caixa]
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Seleciona_Entradas]
 AS
-SELECT * FROM [Fechamento de Caixa]
+-- the register's receipts since its open opening, per payment type
+SELECT [Tipo Pagamento], SUM([Valor Líquido]) AS [Total] FROM [Recebimentos]
+WHERE [Data] >= (SELECT MAX([Data/Hora Abertura]) FROM [Abertura Caixa] WHERE [Data/Hora Fechamento] IS NULL)
+GROUP BY [Tipo Pagamento] ORDER BY [Tipo Pagamento]
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Verifica_Movimento_Em_Aberto]
 AS
-SELECT * FROM [Fechamento de Caixa]
+-- the tables, counter sales and deliveries still open, which keep the register from closing
+SELECT COUNT(DISTINCT CASE WHEN [MESA] IS NOT NULL THEN [MESA] END) AS [Mesas],
+COUNT(DISTINCT [Nº Cupom Balcão]) AS [Balcao],
+COUNT(DISTINCT [Nº Cupom Entrega]) AS [Entregas]
+FROM [Movimentação] WHERE ISNULL([Encerrado], 0) = 0
 GO
 CREATE PROCEDURE [Fechamento_Conta_Delete]
 AS
@@ -9911,8 +9942,10 @@ AS
 INSERT INTO [Fechamento de Caixa] ([Data/Hora Abertura], [Nº Caixa], [Operador], [Tipo Pagamento], [Valor Apurado], [Loja], [Data/Hora Fechamento], [Período], [Credor]) VALUES (@Data_Hora_Abertura, @Nº_Caixa, @Operador, @Tipo_Pagamento, @Valor_Apurado, @Loja, @Data_Hora_Fechamento, @Período, @Credor)
 GO
 CREATE PROCEDURE [Fechamento_Seleciona_NºAtual]
+@Caixa int = NULL
 AS
-SELECT * FROM [Fechamento de Caixa]
+-- the register's last closing number
+SELECT ISNULL(MAX([Nº Fechamento]), 0) AS [Nº Fechamento Atual] FROM [Abertura Caixa] WHERE [Nº Caixa] = @Caixa
 GO
 CREATE PROCEDURE [Fechamentos_Recebidos_Select]
 @Arquivo decimal(18,4) = NULL,
@@ -13465,10 +13498,10 @@ GO
 CREATE PROCEDURE [Sangrias_Local_Insert]
 @OperacaoData datetime = NULL,
 @Valor decimal(18,4) = NULL,
-@Tipo_Pagamento int = NULL,
+@Tipo_Pagamento varchar(255) = NULL,
 @Cupom decimal(18,4) = NULL,
 @Operador varchar(255) = NULL,
-@Periodo decimal(18,4) = NULL,
+@Periodo varchar(255) = NULL,
 @Código_Loja int = NULL,
 @Caixa decimal(18,4) = NULL,
 @diaCaixa datetime = NULL,
@@ -13480,7 +13513,9 @@ CREATE PROCEDURE [Sangrias_Local_Insert]
 @SerieECF varchar(255) = NULL,
 @Explique varchar(255) = NULL
 AS
-INSERT INTO [Sangrias Local] ([Tipo Pagamento], [Código Loja]) VALUES (@Tipo_Pagamento, @Código_Loja)
+-- unused: @GravarMoviment
+INSERT INTO [Sangrias Local] ([Data/Hora], [Valor], [Tipo Pagamento], [Nº Cupom], [Operador], [Período], [Código Loja], [Nº Caixa], [Data Caixa], [COO], [Tela], [Data Movimento ECF], [Número ECF], [Série ECF], [Motivo])
+VALUES (@OperacaoData, @Valor, @Tipo_Pagamento, @Cupom, @Operador, @Periodo, @Código_Loja, @Caixa, @diaCaixa, @COO, @FrmVenda, @DiaECF, @NumeroECF, @SerieECF, @Explique)
 GO
 CREATE PROCEDURE [Selecao_Vendas_Verifica_Caixa_Finalizado]
 AS

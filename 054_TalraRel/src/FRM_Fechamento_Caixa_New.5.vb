@@ -226,7 +226,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
             'imprimindo caixa
             Dim dir As String
             ' Ends with a backslash because file names are appended directly.
-            dir = "c:\ms\dravedex\PDV\Dados\Fechamentos\Impressos\"
+            dir = "c:\ms\misterchefnet\PDV\Dados\Fechamentos\Impressos\"
 
             If Not ComCLS.imprimeCaixa(Config.ConexaoDadosLocal, "CAIXA", "C:\ms\dravedex\dravedex.ini", txtFechamento.Text, txtDataFechamento.Text, Config.CaixaNumero, ClasseFuncoesGerais.ConfigLoja, Config.Config_Caixa_Imprimir_Reduzido, True) Then
                 Return False

@@ -52,6 +52,27 @@ Public Class CaixaTests
         Assert.Equal(150D, CDec(linhas.Rows(0)("Troco")))
     End Sub
 
+    ' the opening refuses a blank float with its own message and writes nothing
+    <Fact>
+    Public Sub AberturaSemTrocoRecusada()
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each tela In Application.OpenForms.OfType(Of FRM_Abertura_Caixa)().Where(Function(f) f.Visible).ToList()
+                                         relogio.Stop()
+                                         tela.txtTroco.Text = ""
+                                         tela.FinalizaAbertura(True)
+                                         tela.Close()
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Dim aberto As Boolean = True
+        Dim mensagens = Respondendo(Sub() aberto = TelaAbreCaixa())
+        relogio.Dispose()
+        Assert.False(aberto)
+        Assert.Contains(mensagens, Function(m) m.Contains("coloque o valor do troco"))
+        Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Abertura Caixa] WHERE [Nº Caixa] = 9").Rows.Count)
+    End Sub
+
     ' J-054-85: a cash drop asks its reason and is recorded as the register's payment "SANGRIA DINHEIRO"
     <Fact>
     Public Sub SangriaGravaComMotivo()

@@ -203,7 +203,7 @@ Partial Public Class ClasseFuncoesGerais
             ' The match ignores case but not spelling, so an equivalent path written another way
             ' (relative, or a different drive) falls through to Case Else.
             Select Case UCase(ArquivoINI)
-                Case UCase("C:\Ms\Misterchefnet\Misterchefnet.ini")
+                Case UCase("C:\Ms\Misterchefnet\Misterchefnet.ini"), UCase("C:\Ms\Dravedex\Dravedex.ini")
                     Retorno = Retorno & Config.ConsultaNomePC & PulaLinhaImpressao
                     Retorno = Retorno & Config.LeDadoArquivoIni("IMPRESSORA " & PontoProducao, "Maquina", Config.ConsultaNomePC, ArquivoINI) & PulaLinhaImpressao
                     Retorno = Retorno & Config.LeDadoArquivoIni("IMPRESSORA " & PontoProducao, "Porta", "LPT1", ArquivoINI) & PulaLinhaImpressao
