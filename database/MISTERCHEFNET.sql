@@ -588,6 +588,9 @@ CREATE TABLE [Cartões Ocorrencias] (
 )
 GO
 CREATE TABLE [Cartões Ocorrencias Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL
 )
 GO
@@ -605,6 +608,8 @@ CREATE TABLE [Cartões Pagos] (
 )
 GO
 CREATE TABLE [Cartões Pagos Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Nº Caixa] int NULL,
 [Data Caixa] datetime NULL,
 [Cartão] decimal(18,4) NULL,
@@ -836,6 +841,8 @@ CREATE TABLE [ComboSubgrupo] (
 )
 GO
 CREATE TABLE [CombosVendidos local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
 [ID] uniqueidentifier NOT NULL,
 [ControleCombo] int NULL,
 [NSU] int NULL DEFAULT 0,
@@ -858,6 +865,8 @@ CONSTRAINT [PK_CombosVendidos local] PRIMARY KEY ([ID])
 )
 GO
 CREATE TABLE [CombosVendidosItens Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
 [ComboVendidoId] uniqueidentifier NULL,
 [NumItem] varchar(100) NULL,
 [ComboId] int NULL,
@@ -900,6 +909,8 @@ CREATE TABLE [Comissões] (
 )
 GO
 CREATE TABLE [Comissões Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [ValorPIS] decimal(18,4) NULL,
 [Valor] decimal(18,4) NULL,
 [Repique] bit NULL DEFAULT 0,
@@ -1087,6 +1098,8 @@ CONSTRAINT [PK_Conciliação de Caixa] PRIMARY KEY ([Controle])
 )
 GO
 CREATE TABLE [Conciliação de Caixa Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
 [Valor Apurado] decimal(18,4) NULL,
 [Valor Banco Dados] decimal(18,4) NULL,
 [Valor Apurado Original] decimal(18,4) NULL,
@@ -2010,6 +2023,9 @@ CONSTRAINT [PK_Conta Corrente Assinada] PRIMARY KEY ([CONTROLE])
 )
 GO
 CREATE TABLE [Conta Corrente Assinada Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Loja] int NULL
 )
 GO
@@ -2099,6 +2115,9 @@ CREATE TABLE [Contas Canceladas] (
 )
 GO
 CREATE TABLE [Contas Canceladas Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL
 )
 GO
@@ -2158,6 +2177,9 @@ CREATE TABLE [Contas Reimpressas] (
 )
 GO
 CREATE TABLE [Contas Reimpressas Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL
 )
 GO
@@ -2175,6 +2197,9 @@ CREATE TABLE [Contra Vales Emitidos] (
 )
 GO
 CREATE TABLE [Contra Vales Emitidos Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL
 )
 GO
@@ -2324,6 +2349,8 @@ CREATE TABLE [Descontos] (
 )
 GO
 CREATE TABLE [Descontos Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL,
 [Nº Cupom] int NULL,
 [Nº Caixa] int NULL,
@@ -2440,6 +2467,8 @@ CREATE TABLE [ECF Item Log] (
 )
 GO
 CREATE TABLE [ECF Item Log Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Quantidade] decimal(18,4) NULL,
 [Valor Liquido] decimal(18,4) NULL,
 [Data Movimento] datetime NULL,
@@ -4973,6 +5002,9 @@ CREATE TABLE [Pedidos Cancelados ECF] (
 )
 GO
 CREATE TABLE [Pedidos Cancelados Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Operador] varchar(100) NULL,
 [Data Caixa] datetime NULL
 )
@@ -5321,6 +5353,8 @@ CREATE TABLE [Produto Cortesia Cliente] (
 )
 GO
 CREATE TABLE [Produto Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Código Produto] float NULL,
 [Nº Terminal] int NULL,
 [Local Impressão] varchar(100) NULL,
@@ -5628,6 +5662,8 @@ CREATE TABLE [RetornosSAT] (
 )
 GO
 CREATE TABLE [Sangrias Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data/Hora] datetime NULL,
 [Valor] decimal(18,4) NULL,
 [Tipo Pagamento] varchar(100) NULL,
@@ -5920,6 +5956,9 @@ CREATE TABLE [ToPayIntegracao] (
 )
 GO
 CREATE TABLE [Totalizador Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [SubTotalDocumento] decimal(18,4) NULL,
 [TotalDocumento] decimal(18,4) NULL,
 [ValorPIS] decimal(18,4) NULL,
@@ -9840,8 +9879,36 @@ UPDATE [Abertura Caixa] SET [Data/Hora Fechamento] = @Fechamento, [Operador Fech
 WHERE [Data/Hora Abertura] = (SELECT MAX([Data/Hora Abertura]) FROM [Abertura Caixa]) AND [Data/Hora Fechamento] IS NULL
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Limpa_Locais]
+@DataEnvioECF datetime = NULL
 AS
-DELETE FROM [Fechamento de Caixa]
+-- after the closing, the register's local rows that carry a closing number are cleared; the
+-- fiscal logs only up to the date from which pending ones are still sent
+DELETE FROM [Produto Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Produto Composições] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Caixa Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Sangrias Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Comissões Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Descontos Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Contra Vales Emitidos Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Conciliação de Caixa Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Cartões Ocorrencias Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Cartões Pagos Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Contas Canceladas Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Pedidos Cancelados Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Contas Reimpressas Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Conta Corrente Assinada Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Livros Fiscais Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Mapa Resumo Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Giro de Mesas Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Transferencia Mesa Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Fidelidade Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [CombosVendidos Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [CombosVendidosItens Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Totalizador Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [ComissoesCanceladas Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [PedidosOnline Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [ECF Log Local] WHERE [Nº Fechamento] IS NOT NULL AND [Data Movimento] <= @DataEnvioECF
+DELETE FROM [ECF Item Log Local] WHERE [Nº Fechamento] IS NOT NULL AND [Data Movimento] <= @DataEnvioECF
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Seleciona_Entradas]
 AS

@@ -96,6 +96,33 @@ Public Class CaixaTests
         Assert.Equal(40D, CDec(linhas.Rows(0)(0)))
     End Sub
 
+    ' J-054-84: the closing records the register's closing, finalised, and closes its opening
+    <Fact>
+    Public Sub FechamentoGravaEFinaliza()
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 120, 'TESTE CAIXA', 1, 9, '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        ' the folder the installation leaves for the closing tapes
+        IO.Directory.CreateDirectory("C:/Ms/MisterChefNet/PDV/Dados/Fechamentos/Impressos")
+        Dim tela As New FRM_Fechamento_Caixa_New
+        Dim fechado As Boolean
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     If Not tela.Visible Then Return
+                                     relogio.Stop()
+                                     fechado = tela.finaliza(True, False)
+                                     tela.Close()
+                                 End Sub
+        relogio.Start()
+        Dim mensagens = Respondendo(Sub() tela.ShowDialog())
+        relogio.Dispose()
+        Assert.True(fechado, String.Join(" / ", mensagens))
+        Dim fechamento = Ambiente.Consulta("SELECT [Nº Fechamento], [Finalizado], [Troco] FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9")
+        Assert.Equal(1, fechamento.Rows.Count)
+        Assert.True(CBool(fechamento.Rows(0)("Finalizado")))
+        Assert.Equal(120D, CDec(fechamento.Rows(0)("Troco")))
+        Dim abertura = Ambiente.Consulta("SELECT [Nº Fechamento] FROM [Abertura Caixa] WHERE [Nº Caixa] = 9 AND [Data/Hora Fechamento] IS NOT NULL")
+        Assert.Equal(CInt(fechamento.Rows(0)("Nº Fechamento")), CInt(abertura.Rows(0)(0)))
+    End Sub
+
     ' runs acao, answering each message box with its default button (the screens stay open)
     Private Shared Function Respondendo(ByVal acao As Action) As List(Of String)
         Dim textos As New List(Of String)
@@ -103,7 +130,8 @@ Public Class CaixaTests
         AddHandler fechador.Tick, Sub()
                                       For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
                                           textos.Add(String.Join("|", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
-                                          f.Close()
+                                          ' the default button, as Enter answers it
+                                          If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.Close()
                                       Next
                                   End Sub
         fechador.Start()
