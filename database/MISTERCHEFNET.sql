@@ -9866,6 +9866,7 @@ CREATE PROCEDURE [Fechamento_Caixa_Inserir]
 @Importado bit = NULL,
 @Finalizado bit = NULL
 AS
+-- unused: @SaldoAbertura @SaldoFechamento @p12 @p13 (the closing row has no balance columns; the two are sent as 0)
 INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Nº Fechamento], [Valor Total], [Loja], [Data Movimento], [Importado], [Finalizado]) VALUES (@Caixa, @Abertura, @Operador_Abertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @Contador, @vlrTotal, @Loja, @Movimento, @Importado, @Finalizado)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir_Abertura]
@@ -9875,6 +9876,7 @@ CREATE PROCEDURE [Fechamento_Caixa_Inserir_Abertura]
 @Loja int = NULL
 AS
 -- the latest opening, the one the closing screen read, gets its closing
+-- unused: @Loja (the register's own database holds one store)
 UPDATE [Abertura Caixa] SET [Data/Hora Fechamento] = @Fechamento, [Operador Fechamento] = @Operador_Fechamento, [Nº Fechamento] = @NFechamento
 WHERE [Data/Hora Abertura] = (SELECT MAX([Data/Hora Abertura]) FROM [Abertura Caixa]) AND [Data/Hora Fechamento] IS NULL
 GO
@@ -13264,6 +13266,7 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @chaveCFe varchar(255) = NULL
 AS
 -- one argument per value CaixaInsertPagamento sends, in its order
+-- unused: @CupomNumero @Pessoas @Banco @Cheque @Telefone @ChequeRG @arzDEL @mEsa @arzSangria @ToShortTimeString @arzBAL @Entregador @TempoEntrega @TempoPreparo @Repique @ChequeRG2 @PagtoPendura @COO @CodigoCliente @VariosCartoes @arzCRE @arzAssigned @ValorMaior @LojaCliente @Credor @OrdemNF @SerieNF @SubserieNF @TEF @Vinculado @MovDay @arzAUTO @expLive @NomeTelaBalcao @GuidNfe @CooConferenciaConta @SerieFiscal @NumeroSerieECFConferenciaConta @VendaNFCe @GuidVenda @CodigoIntegracao @CodigoExterno @PagoOnline @VendaSAT @chaveCFe ([Recebimentos] keeps the amount, type, dates, operator, period, store and register)
 INSERT INTO [Recebimentos] ([Data Operacao], [Valor Líquido], [Valor Total], [Tipo Pagamento], [Data Vencimento], [Compensado], [Operador], [Período], [Loja], [Cartão], [Ticket], [Nº Caixa], [Data Caixa], [Data]) VALUES (@DayHour, @Valor_Líquido, @ValorBruto, @Tipo_Pagamento, @VencimentoDay, @Compensado, @Operador, @ConfigPeriodo, @Loja, @Cartão, @Ticket, @CaixaNumero, @Data_Caixa, ISNULL(@Data, @DayHour))
 GO
 CREATE PROCEDURE [Recebimento_Inserir_Composicoes]
