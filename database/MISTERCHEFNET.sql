@@ -1,5 +1,6 @@
 CREATE TABLE [Abertura Caixa] (
 [Data/Hora Abertura] datetime NULL,
+[Saldo Atual] decimal(18,4) NULL,
 [Troco] decimal(18,4) NULL,
 [Saldo Abertura] decimal(18,4) NULL,
 [Operador Abertura] varchar(100) NULL,
@@ -588,6 +589,9 @@ CREATE TABLE [Cartões Ocorrencias] (
 )
 GO
 CREATE TABLE [Cartões Ocorrencias Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL
 )
 GO
@@ -605,6 +609,8 @@ CREATE TABLE [Cartões Pagos] (
 )
 GO
 CREATE TABLE [Cartões Pagos Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Nº Caixa] int NULL,
 [Data Caixa] datetime NULL,
 [Cartão] decimal(18,4) NULL,
@@ -836,6 +842,8 @@ CREATE TABLE [ComboSubgrupo] (
 )
 GO
 CREATE TABLE [CombosVendidos local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
 [ID] uniqueidentifier NOT NULL,
 [ControleCombo] int NULL,
 [NSU] int NULL DEFAULT 0,
@@ -858,6 +866,8 @@ CONSTRAINT [PK_CombosVendidos local] PRIMARY KEY ([ID])
 )
 GO
 CREATE TABLE [CombosVendidosItens Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
 [ComboVendidoId] uniqueidentifier NULL,
 [NumItem] varchar(100) NULL,
 [ComboId] int NULL,
@@ -900,6 +910,8 @@ CREATE TABLE [Comissões] (
 )
 GO
 CREATE TABLE [Comissões Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [ValorPIS] decimal(18,4) NULL,
 [Valor] decimal(18,4) NULL,
 [Repique] bit NULL DEFAULT 0,
@@ -1088,6 +1100,8 @@ CONSTRAINT [PK_Conciliação de Caixa] PRIMARY KEY ([Controle])
 )
 GO
 CREATE TABLE [Conciliação de Caixa Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
 [Valor Apurado] decimal(18,4) NULL,
 [Valor Banco Dados] decimal(18,4) NULL,
 [Valor Apurado Original] decimal(18,4) NULL,
@@ -2028,6 +2042,9 @@ CONSTRAINT [PK_Conta Corrente Assinada] PRIMARY KEY ([CONTROLE])
 )
 GO
 CREATE TABLE [Conta Corrente Assinada Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Loja] int NULL
 )
 GO
@@ -2117,6 +2134,9 @@ CREATE TABLE [Contas Canceladas] (
 )
 GO
 CREATE TABLE [Contas Canceladas Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL
 )
 GO
@@ -2176,6 +2196,9 @@ CREATE TABLE [Contas Reimpressas] (
 )
 GO
 CREATE TABLE [Contas Reimpressas Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL
 )
 GO
@@ -2204,7 +2227,9 @@ CREATE TABLE [Contra Vales Emitidos Local] (
 [Nº Caixa] int NULL,
 [Delivery Live] bit NULL DEFAULT 0,
 [GuidNfe] varchar(50) NULL,
-[GuidVenda] varchar(50) NULL
+[GuidVenda] varchar(50) NULL,
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Controle Acesso] (
@@ -2353,6 +2378,8 @@ CREATE TABLE [Descontos] (
 )
 GO
 CREATE TABLE [Descontos Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL,
 [Nº Cupom] int NULL,
 [Nº Caixa] int NULL,
@@ -2469,6 +2496,8 @@ CREATE TABLE [ECF Item Log] (
 )
 GO
 CREATE TABLE [ECF Item Log Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Quantidade] decimal(18,4) NULL,
 [Valor Liquido] decimal(18,4) NULL,
 [Data Movimento] datetime NULL,
@@ -2608,6 +2637,8 @@ CREATE TABLE [ECF Log] (
 GO
 CREATE TABLE [ECF Log Local] (
 [CCF] int NULL,
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [NFCe] bit NULL DEFAULT 0,
 [Num_Serie_NF] decimal(18,4) NULL,
 [Nº Loja] int NULL,
@@ -3073,6 +3104,7 @@ CREATE TABLE [FaseConsumoMesa] (
 GO
 CREATE TABLE [Fechamento de Caixa] (
 [Data/Hora Abertura] datetime NULL,
+[Nº Fechamento] int NULL,
 [Período Abertura] varchar(100) NULL,
 [Nº Caixa] int NULL,
 [Loja] int NULL,
@@ -5056,6 +5088,9 @@ CREATE TABLE [Pedidos Cancelados ECF] (
 )
 GO
 CREATE TABLE [Pedidos Cancelados Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Operador] varchar(100) NULL,
 [Data Caixa] datetime NULL
 )
@@ -5410,7 +5445,11 @@ CREATE TABLE [Produto Cortesia Cliente] (
 )
 GO
 CREATE TABLE [Produto Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Código Produto] float NULL,
+[Nº Terminal] int NULL,
+[Local Impressão] varchar(100) NULL,
 [Nome Produto] varchar(100) NULL,
 [Preço] decimal(18,4) NULL,
 [Tributo] decimal(18,4) NULL,
@@ -5721,6 +5760,8 @@ CREATE TABLE [Sangrias Local] (
 [Nº Cupom] int NULL,
 [Operador] varchar(100) NULL,
 [Período] varchar(100) NULL,
+[Nº Fechamento] int NULL,
+[Data/Hora] datetime NULL,
 [Código Loja] int NULL,
 [Nº Caixa] int NULL,
 [Data Caixa] datetime NULL,
@@ -5731,6 +5772,9 @@ CREATE TABLE [Sangrias Local] (
 [Número ECF] varchar(100) NULL,
 [Série ECF] varchar(100) NULL,
 [Explique] varchar(255) NULL,
+[Tela] varchar(100) NULL,
+[Data Movimento ECF] datetime NULL,
+[Motivo] varchar(255) NULL,
 [Marcar] bit NULL DEFAULT 0
 )
 GO
@@ -6010,6 +6054,9 @@ CREATE TABLE [ToPayIntegracao] (
 )
 GO
 CREATE TABLE [Totalizador Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [SubTotalDocumento] decimal(18,4) NULL,
 [TotalDocumento] decimal(18,4) NULL,
 [ValorPIS] decimal(18,4) NULL,
@@ -6387,8 +6434,7 @@ CREATE PROCEDURE [Abertura_Caixa_Inserir]
 @Nº_Caixa int = NULL,
 @NomePC varchar(255) = NULL
 AS
--- @Saldo: the till's balance when it opens (the last closing's balance the screen shows)
-INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Saldo Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa], [Nome Caixa]) VALUES (@Abertura, @Saldo, @Troco, @Operador, @Periodo, @Nº_Caixa, @NomePC)
+INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Saldo Atual], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa], [Nome Caixa]) VALUES (@Abertura, @Saldo, @Troco, @Operador, @Periodo, @Nº_Caixa, @NomePC)
 GO
 CREATE PROCEDURE [Abertura_Caixa_Seleciona_Saldo]
 @CaixaNumero decimal(18,4) = NULL,
@@ -6535,14 +6581,17 @@ SELECT * FROM [Estoque] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Códig
 GO
 CREATE PROCEDURE [Baixa_Estoque_Seleciona_Produtos_Agrupados]
 AS
-SELECT * FROM [Estoque]
+-- the register's items sold and not yet taken from stock, per product, terminal and print place
+SELECT [Código Produto], SUM([Quantidade]) AS [Quantidade], [Nº Terminal], [Local Impressão], MAX([Data Caixa]) AS [Data Caixa], [Composição]
+FROM [Produto Local] WHERE ISNULL([Baixa de Estoque], 0) = 0
+GROUP BY [Código Produto], [Nº Terminal], [Local Impressão], [Composição]
 GO
 CREATE PROCEDURE [Baixa_Estoque_True_Agrupados]
-@Comando varchar(255) = NULL,
+@Comando float = NULL,
 @Terminal int = NULL,
 @Impressão varchar(255) = NULL
 AS
-SELECT * FROM [Estoque]
+UPDATE [Produto Local] SET [Baixa de Estoque] = 1 WHERE [Código Produto] = @Comando AND ISNULL([Nº Terminal], 0) = ISNULL(@Terminal, 0) AND ISNULL([Local Impressão], '') = ISNULL(@Impressão, '')
 GO
 CREATE PROCEDURE [Balcao_Pendente_Carrega_Grade]
 @Then varchar(255) = NULL
@@ -9915,9 +9964,7 @@ CREATE PROCEDURE [Fechamento_Caixa_Finalizar]
 @Data_Hora_Abertura datetime = NULL,
 @Fechamento int = NULL
 AS
--- the till's closing of this opening (number @Fechamento) is finished
-UPDATE [Fechamento de Caixa] SET [Finalizado] = 1
-WHERE [Nº Caixa] = @Nº_Caixa AND [Data/Hora Abertura] = @Data_Hora_Abertura AND (@Fechamento IS NULL OR [Contador] = @Fechamento)
+UPDATE [Fechamento de Caixa] SET [Finalizado] = 1 WHERE [Nº Caixa] = @Nº_Caixa AND [Data/Hora Abertura] = @Data_Hora_Abertura AND [Nº Fechamento] = @Fechamento
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir]
 @Caixa varchar(255) = NULL,
@@ -9938,9 +9985,8 @@ CREATE PROCEDURE [Fechamento_Caixa_Inserir]
 @Importado bit = NULL,
 @Finalizado bit = NULL
 AS
--- @Contador: the count of the till's money the operator typed at the closing
-INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Saldo Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Saldo Fechamento], [Contagem], [Valor Total], [Acumulador Cortesia], [Acumulador Pendura], [Loja], [Data Movimento], [Importado], [Finalizado])
-VALUES (@Caixa, @Abertura, @Operador_Abertura, @SaldoAbertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @SaldoFechamento, @Contador, @vlrTotal, @AcumuladorCortesia, @AcumuladorPendura, @Loja, @Movimento, @Importado, @Finalizado)
+-- unused: @SaldoAbertura @SaldoFechamento @p12 @p13 (the closing row has no balance columns; the two are sent as 0)
+INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Nº Fechamento], [Valor Total], [Loja], [Data Movimento], [Importado], [Finalizado]) VALUES (@Caixa, @Abertura, @Operador_Abertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @Contador, @vlrTotal, @Loja, @Movimento, @Importado, @Finalizado)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir_Abertura]
 @Fechamento datetime = NULL,
@@ -9948,21 +9994,57 @@ CREATE PROCEDURE [Fechamento_Caixa_Inserir_Abertura]
 @NFechamento int = NULL,
 @Loja int = NULL
 AS
--- the closing is written into the store's opening that is still open
+-- the latest opening, the one the closing screen read, gets its closing
+-- unused: @Loja (the register's own database holds one store)
 UPDATE [Abertura Caixa] SET [Data/Hora Fechamento] = @Fechamento, [Operador Fechamento] = @Operador_Fechamento, [Nº Fechamento] = @NFechamento
-WHERE [Data/Hora Fechamento] IS NULL AND (@Loja IS NULL OR [Loja] = @Loja OR [Loja] IS NULL)
+WHERE [Data/Hora Abertura] = (SELECT MAX([Data/Hora Abertura]) FROM [Abertura Caixa]) AND [Data/Hora Fechamento] IS NULL
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Limpa_Locais]
+@DataEnvioECF datetime = NULL
 AS
-DELETE FROM [Fechamento de Caixa]
+-- after the closing, the register's local rows that carry a closing number are cleared; the
+-- fiscal logs only up to the date from which pending ones are still sent
+DELETE FROM [Produto Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Produto Composições] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Caixa Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Sangrias Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Comissões Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Descontos Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Contra Vales Emitidos Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Conciliação de Caixa Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Cartões Ocorrencias Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Cartões Pagos Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Contas Canceladas Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Pedidos Cancelados Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Contas Reimpressas Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Conta Corrente Assinada Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Livros Fiscais Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Mapa Resumo Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Giro de Mesas Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Transferencia Mesa Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Fidelidade Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [CombosVendidos Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [CombosVendidosItens Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Totalizador Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [ComissoesCanceladas Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [PedidosOnline Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [ECF Log Local] WHERE [Nº Fechamento] IS NOT NULL AND [Data Movimento] <= @DataEnvioECF
+DELETE FROM [ECF Item Log Local] WHERE [Nº Fechamento] IS NOT NULL AND [Data Movimento] <= @DataEnvioECF
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Seleciona_Entradas]
 AS
-SELECT * FROM [Fechamento de Caixa]
+-- the register's receipts since its open opening, per payment type
+SELECT [Tipo Pagamento], SUM([Valor Líquido]) AS [Total] FROM [Recebimentos]
+WHERE [Data] >= (SELECT MAX([Data/Hora Abertura]) FROM [Abertura Caixa] WHERE [Data/Hora Fechamento] IS NULL)
+GROUP BY [Tipo Pagamento] ORDER BY [Tipo Pagamento]
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Verifica_Movimento_Em_Aberto]
 AS
-SELECT * FROM [Fechamento de Caixa]
+-- the tables, counter sales and deliveries still open, which keep the register from closing
+SELECT COUNT(DISTINCT CASE WHEN [MESA] IS NOT NULL THEN [MESA] END) AS [Mesas],
+COUNT(DISTINCT [Nº Cupom Balcão]) AS [Balcao],
+COUNT(DISTINCT [Nº Cupom Entrega]) AS [Entregas]
+FROM [Movimentação] WHERE ISNULL([Encerrado], 0) = 0
 GO
 CREATE PROCEDURE [Fechamento_Conta_Delete]
 AS
@@ -10048,8 +10130,10 @@ AS
 INSERT INTO [Fechamento de Caixa] ([Data/Hora Abertura], [Nº Caixa], [Operador], [Tipo Pagamento], [Valor Apurado], [Loja], [Data/Hora Fechamento], [Período], [Credor]) VALUES (@Data_Hora_Abertura, @Nº_Caixa, @Operador, @Tipo_Pagamento, @Valor_Apurado, @Loja, @Data_Hora_Fechamento, @Período, @Credor)
 GO
 CREATE PROCEDURE [Fechamento_Seleciona_NºAtual]
+@Caixa int = NULL
 AS
-SELECT * FROM [Fechamento de Caixa]
+-- the register's last closing number
+SELECT ISNULL(MAX([Nº Fechamento]), 0) AS [Nº Fechamento Atual] FROM [Abertura Caixa] WHERE [Nº Caixa] = @Caixa
 GO
 CREATE PROCEDURE [Fechamentos_Recebidos_Select]
 @Arquivo decimal(18,4) = NULL,
@@ -13408,6 +13492,7 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @chaveCFe varchar(255) = NULL
 AS
 -- one argument per value CaixaInsertPagamento sends, in its order
+-- unused: @CupomNumero @Pessoas @Banco @Cheque @Telefone @ChequeRG @arzDEL @mEsa @arzSangria @ToShortTimeString @arzBAL @Entregador @TempoEntrega @TempoPreparo @Repique @ChequeRG2 @PagtoPendura @COO @CodigoCliente @VariosCartoes @arzCRE @arzAssigned @ValorMaior @LojaCliente @Credor @OrdemNF @SerieNF @SubserieNF @TEF @Vinculado @MovDay @arzAUTO @expLive @NomeTelaBalcao @GuidNfe @CooConferenciaConta @SerieFiscal @NumeroSerieECFConferenciaConta @VendaNFCe @GuidVenda @CodigoIntegracao @CodigoExterno @PagoOnline @VendaSAT @chaveCFe ([Recebimentos] keeps the amount, type, dates, operator, period, store and register)
 INSERT INTO [Recebimentos] ([Data Operacao], [Valor Líquido], [Valor Total], [Tipo Pagamento], [Data Vencimento], [Compensado], [Operador], [Período], [Loja], [Cartão], [Ticket], [Nº Caixa], [Data Caixa], [Data]) VALUES (@DayHour, @Valor_Líquido, @ValorBruto, @Tipo_Pagamento, @VencimentoDay, @Compensado, @Operador, @ConfigPeriodo, @Loja, @Cartão, @Ticket, @CaixaNumero, @Data_Caixa, ISNULL(@Data, @DayHour))
 GO
 CREATE PROCEDURE [Recebimento_Inserir_Composicoes]
@@ -13709,10 +13794,10 @@ GO
 CREATE PROCEDURE [Sangrias_Local_Insert]
 @OperacaoData datetime = NULL,
 @Valor decimal(18,4) = NULL,
-@Tipo_Pagamento varchar(100) = NULL,
-@Cupom int = NULL,
+@Tipo_Pagamento varchar(255) = NULL,
+@Cupom decimal(18,4) = NULL,
 @Operador varchar(255) = NULL,
-@Periodo varchar(100) = NULL,
+@Periodo varchar(255) = NULL,
 @Código_Loja int = NULL,
 @Caixa int = NULL,
 @diaCaixa datetime = NULL,
@@ -13724,8 +13809,9 @@ CREATE PROCEDURE [Sangrias_Local_Insert]
 @SerieECF varchar(255) = NULL,
 @Explique varchar(255) = NULL
 AS
-INSERT INTO [Sangrias Local] ([Data Operação], [Valor], [Tipo Pagamento], [Nº Cupom], [Operador], [Período], [Código Loja], [Nº Caixa], [Data Caixa], [Gravar em Moviment], [COO], [Forma Venda], [Data ECF], [Número ECF], [Série ECF], [Explique])
-VALUES (@OperacaoData, @Valor, @Tipo_Pagamento, @Cupom, @Operador, @Periodo, @Código_Loja, @Caixa, @diaCaixa, @GravarMoviment, @COO, @FrmVenda, @DiaECF, @NumeroECF, @SerieECF, @Explique)
+-- unused: @GravarMoviment
+INSERT INTO [Sangrias Local] ([Data/Hora], [Valor], [Tipo Pagamento], [Nº Cupom], [Operador], [Período], [Código Loja], [Nº Caixa], [Data Caixa], [COO], [Tela], [Data Movimento ECF], [Número ECF], [Série ECF], [Motivo])
+VALUES (@OperacaoData, @Valor, @Tipo_Pagamento, @Cupom, @Operador, @Periodo, @Código_Loja, @Caixa, @diaCaixa, @COO, @FrmVenda, @DiaECF, @NumeroECF, @SerieECF, @Explique)
 GO
 CREATE PROCEDURE [Selecao_Vendas_Verifica_Caixa_Finalizado]
 AS
