@@ -300,6 +300,7 @@ Partial Public Class Frm_Ferramentas
                     Sqlinsert += "," & C_Texto("NAVY")                      'Cor de Texto      [1:str]
                     Sqlinsert += "," & Converters.Formata_Numerico_Nulo_Dados("")          'PLU               [1:int]
                     Sqlinsert += "," & Converters.Formata_Numerico_Nulo_Dados("")          'Destino Impressora 
+                    Sqlinsert += "," & C_boolCampo(Nothing, True)          'CSOSN_Entrada
                     Sqlinsert += "," & Converters.crtNumero(0)
                     Sqlinsert += "," & Converters.crtNumero(0)
                     Sqlinsert += "," & Converters.crtBooleano(False)           'Budget         

@@ -288,6 +288,7 @@ Partial Public Class Frm_Ferramentas
                         Sqlinsert = Sqlinsert & "," & C_Texto("NAVY")
                         Sqlinsert = Sqlinsert & "," & Formata_Numerico_Nulo_Dados("")
                         Sqlinsert = Sqlinsert & "," & Formata_Numerico_Nulo_Dados("")
+                        Sqlinsert = Sqlinsert & "," & C_boolCampo(Nothing, True)
                         Sqlinsert = Sqlinsert & "," & crtNumero(0)
                         Sqlinsert = Sqlinsert & "," & crtNumero(0)
 
@@ -657,7 +658,7 @@ Partial Public Class Frm_Ferramentas
             End If
 
             'Grupos
-            Sqlinsert = "insert into [Grupo Subgrupo] select distinct grupo "
+            Sqlinsert = "insert into [Grupo Subgrupo] ([Descrição], [Operador], [Data Atualização], [Grupo], [GUID], [Loja], [Exibir na Venda], [Ordem], [Pedido Completo]) select distinct grupo "
             Sqlinsert = Sqlinsert & "," & C_Texto("FERRAMENTAS")
             Sqlinsert = Sqlinsert & "," & crtData(Now())
             Sqlinsert = Sqlinsert & "," & C_Texto("GRUPO")
@@ -676,7 +677,7 @@ Partial Public Class Frm_Ferramentas
 
 
             'SubGrupos
-            Sqlinsert = "insert into [Grupo Subgrupo] select distinct [SubGrupo] "
+            Sqlinsert = "insert into [Grupo Subgrupo] ([Descrição], [Operador], [Data Atualização], [Grupo], [GUID], [Loja], [Exibir na Venda], [Ordem], [Pedido Completo]) select distinct [SubGrupo] "
             Sqlinsert = Sqlinsert & "," & C_Texto("FERRAMENTAS")
             Sqlinsert = Sqlinsert & "," & crtData(Now())
             Sqlinsert = Sqlinsert & "," & C_Texto("SUBGRUPO")
@@ -701,7 +702,7 @@ Partial Public Class Frm_Ferramentas
             End If
 
             'Unidade
-            Sqlinsert = "insert into [UNIDADES] SELECT DISTINCT [Unidade], 'EXCEL_'+ [Unidade] FROM Estoque"
+            Sqlinsert = "insert into [UNIDADES] ([unidade], [descricao]) SELECT DISTINCT [Unidade], 'EXCEL_'+ [Unidade] FROM Estoque"
             Sqlinsert = Sqlinsert & "  WHERE [Loja] = " & ClasseFuncoesGerais.ConfigLoja & " and [Unidade] is not null and rtrim([Unidade]) <> ''"
             If Not conn.ExecutaComando(Sqlinsert) Then
                 ComCLS.clsConnection = Nothing

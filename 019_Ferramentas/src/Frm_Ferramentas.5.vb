@@ -310,6 +310,7 @@ Partial Public Class Frm_Ferramentas
                     Sql2 = Sql2 & "," & C_Texto("NAVY") 'cor da fonte dos produto classificacao
                     Sql2 = Sql2 & "," & Formata_Numerico_Nulo_Dados("") 'codigo do produto de materia prima
                     Sql2 = Sql2 & "," & Formata_Numerico_Nulo_Dados("") 'codigo do produto de materia prima
+                    Sql2 = Sql2 & "," & C_boolCampo(Nothing, True) 'CSOSN_Entrada
                     Sql2 = Sql2 & "," & crtNumero(0)
                     Sql2 = Sql2 & "," & crtNumero(0)
                     If IsDBNull(QryAux("BN_REQUEROBS")) = False Then

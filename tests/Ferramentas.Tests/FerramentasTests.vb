@@ -64,6 +64,36 @@ Public Class FerramentasTests
         End Try
     End Sub
 
+    ' J-019-20: Importar Planilha puts each product row of the sheet into [Estoque], every value
+    ' in its field (the procedure's later fields too: purchase tax, pocket text), and rebuilds the
+    ' groups and units from them
+    <Fact>
+    Public Sub PlanilhaImportadaNoEstoque()
+        Dim arquivo = Path.Combine(Ambiente.Pasta, "Planilha Estoque.xlsx")
+        Planilha(arquivo, {"Código Produto", "Nome Produto", "Unidade", "Grupo", "SubGrupo", "Preço", "Local", "Tributo", "Imposto", "Loja"},
+                 {"990102", "PRODUTO DA PLANILHA NOVO", "KG", "GRUPO PLANILHA", "SUB PLANILHA", "12,5", "cozinha", "T", "7", Loja})
+        Dim servidor = Config.ConexaoDados
+        Config.ConexaoDados = servidor.Replace("database=MISTERCHEFNET", "database=DRAVEDEX")
+        Try
+            Using tela = NovaTela()
+                Dim importou As Boolean = False
+                Dim mensagens = Respondendo(Sub() importou = CBool(Chama(tela, "ImportaPlanilha", arquivo)))
+                Assert.True(importou, String.Join(" / ", mensagens))
+                Assert.Contains(mensagens, Function(m) m.Contains("Produtos importados com sucesso"))
+            End Using
+            Dim produto = Consulta("DRAVEDEX", "SELECT [Nome Produto], [Unidade], [Grupo], [Preço Venda], [Local Impressão], [Tributo], [Imposto], [Tributo Compra], [Texto Botao Pocket], [Operador] FROM [Estoque] WHERE [Código Produto] = 990102 AND [Loja] = " & Loja).Rows(0)
+            Assert.Equal({"PRODUTO DA PLANILHA NOVO", "KG", "GRUPO PLANILHA", "COZINHA", "T", "I", "PRODUTO DA PLANILHA", "FERRAMENTAS"},
+                         {produto(0), produto(1), produto(2), produto(4), produto(5), produto(7), produto(8), produto(9)}.Select(Function(v) CStr(v).Trim()).ToArray())
+            Assert.Equal(12.5D, CDec(produto(3)))
+            Assert.Equal(7D, CDec(produto(6)))
+            Assert.Equal(1, CInt(Consulta("DRAVEDEX", "SELECT COUNT(*) FROM [Unidades] WHERE [Unidade] = 'KG'").Rows(0)(0)))
+            Assert.Equal(2, CInt(Consulta("DRAVEDEX", "SELECT COUNT(*) FROM [Grupo Subgrupo] WHERE [Loja] = " & Loja).Rows(0)(0)))
+        Finally
+            Config.ConexaoDados = servidor
+            Consulta("DRAVEDEX", "DELETE FROM [Estoque] WHERE [Loja] = " & Loja & "; DELETE FROM [Grupo Subgrupo] WHERE [Loja] = " & Loja & "; DELETE FROM [Unidades] WHERE [Unidade] = 'KG'")
+        End Try
+    End Sub
+
     ' J-019-20: a workbook without the [Estoque] sheet is refused before anything is imported
     <Fact>
     Public Sub PlanilhaSemAbaEstoqueRecusada()
