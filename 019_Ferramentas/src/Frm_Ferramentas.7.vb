@@ -249,7 +249,7 @@ Partial Public Class Frm_Ferramentas
 
 #Region "ROTINAS ECF"
 
-    Private Sub PbMenuECFAjustaHoraVeraoBematech_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMenuECFAjustaHoraVeraoBematech.ItemClick
+    Private Sub PbMenuECFAjustaHoraVeraoBematech_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMenuECFAjustaHoraVeraoBematech.ItemClick, btnMenuECFAjustaHoraVeraoPririro.ItemClick
         Try
             UsarECF.AlteraHoraVeraoECF("BEMATECH", Config.Config_Perifericos_PortaECF, True)
         Catch ex As Exception

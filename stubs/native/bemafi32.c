@@ -3,7 +3,8 @@
    BemaFI32.ecf there (serial, CNPJ, IE, counters COO/CCF/CRZ/CRO/GNF/CER, grand total in cents,
    fiscal flags), so that reads after a sale show that sale. Answers go into the caller's
    space-filled strings as the driver writes them: fixed-width digits, dates ddmmyy, money in
-   cents. Every call returns 1 (OK); RetornoImpressora answers ACK 6, ST1 0, ST2 0. */
+   cents; daylight saving is flag 4 of the fiscal flags. Every call returns 1 (OK);
+   RetornoImpressora answers ACK 6, ST1 0, ST2 0. */
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
@@ -219,6 +220,13 @@ int Bematech_FI_ReducaoZ(const char *d, const char *h)
 /* set-up and drawer */
 int Bematech_FI_FechaPortaSerial(void) { return 1; }
 int Bematech_FI_ProgramaTruncamento(void) { return 1; }
+/* daylight saving: flag 4 of the fiscal flags, switched on or off at each call, as the driver does */
+int Bematech_FI_ProgramaHorarioVerao(void)
+{
+    carrega();
+    flags ^= 4;
+    return imprime("ProgramaHorarioVerao", flags & 4 ? "1" : "0", "", "");
+}
 int Bematech_FI_AcionaGaveta(void) { return imprime("AcionaGaveta", "", "", ""); }
 int Bematech_FI_AcionaGuilhotinaMFD(const char *modo) { return imprime("AcionaGuilhotina", modo, "", ""); }
 

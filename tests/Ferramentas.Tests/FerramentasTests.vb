@@ -283,6 +283,24 @@ Public Class FerramentasTests
         End Try
     End Sub
 
+    ' J-019-18: ECF › Ajustar Horário de Verão › Pririro (the Bematech printer) switches the
+    ' printer's daylight-saving flag (fiscal flag 4) each time it is run
+    <Fact>
+    Public Sub HorarioDeVeraoNoECFBematech()
+        Dim flags = Function() If(File.Exists("BemaFI32.ecf"), CInt(File.ReadAllText("BemaFI32.ecf").Split(" "c)(13)), 0)
+        Dim antes = flags() And 4
+        Using tela = NovaTela()
+            ' the fiscal-printer classes the form makes with itself
+            Dim ecf = GetType(Frm_Ferramentas).GetField("UsarECF", BindingFlags.Instance Or BindingFlags.NonPublic)
+            ecf.SetValue(tela, Activator.CreateInstance(ecf.FieldType))
+            Dim mensagens = Respondendo(Sub() Item(tela, "btnMenuECFAjustaHoraVeraoPririro").PerformClick())
+            Assert.Contains(mensagens, Function(m) m.Contains("Horário de verão ajustado no ECF Bematech"))
+            Assert.Equal(4 - antes, flags() And 4)
+            Respondendo(Sub() Item(tela, "btnMenuECFAjustaHoraVeraoPririro").PerformClick())
+            Assert.Equal(antes, flags() And 4)
+        End Using
+    End Sub
+
     ' ---------- helpers ----------
 
     ' the main window as its constructor leaves it after the licence check: its designer only
