@@ -427,6 +427,9 @@ class Executor : IDisposable
             if (t == typeof(byte[]) || t == typeof(Guid)) return v;
             if (t == typeof(TimeSpan)) return v is TimeSpan ? v : TimeSpan.Parse(v.ToString());
             if (t == typeof(DateTime) && v is string ds) return DateTime.Parse(ds, System.Globalization.CultureInfo.InvariantCulture);
+            // an empty (or blank) string becomes 0 in an integer, float or money, as SQL Server converts it;
+            // decimal and numeric refuse it there too
+            if (v is string vazio && vazio.Trim() == "" && (t != typeof(decimal) || Regex.IsMatch(tipo, @"^\s*(small)?money\b", RegexOptions.IgnoreCase))) v = 0;
             if ((t == typeof(int) || t == typeof(long) || t == typeof(short) || t == typeof(byte)) && v is not string) v = Math.Truncate(Convert.ToDecimal(v));
             return Convert.ChangeType(v, t, System.Globalization.CultureInfo.InvariantCulture);
         }

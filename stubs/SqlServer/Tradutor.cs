@@ -244,6 +244,10 @@ class Tradutor : TSqlFragmentVisitor
     {
         if (valor is StringLiteral s && s.Value.Trim() is var x && (x.Equals("true", StringComparison.OrdinalIgnoreCase) || x.Equals("false", StringComparison.OrdinalIgnoreCase)))
             Regra(s, () => tipoColuna() is "tinyint(1)" or "bit(1)" ? (x.Equals("true", StringComparison.OrdinalIgnoreCase) ? "1" : "0") : L(s.Value));
+        // an empty (or blank) string written to an integer, float or money column (DECIMAL(19,4), DECIMAL(10,4)
+        // here) is 0, as SQL Server converts it; decimal and numeric refuse it there too
+        else if (valor is StringLiteral v && v.Value.Trim() == "")
+            Regra(v, () => tipoColuna().ToLowerInvariant() is var t && (t.Contains("int") || t.StartsWith("double") || t.StartsWith("float") || t is "decimal(19,4)" or "decimal(10,4)") ? "0" : L(v.Value));
     }
 
     // ---------- expressions ----------
