@@ -2109,7 +2109,7 @@ CREATE TABLE [Contas Fechadas] (
 [Nº Pessoas] int NULL,
 [Data/Hora Fechamento] datetime NULL,
 [Nº Cupom Central] int NULL,
-[Sem Serviço] decimal(18,4) NULL,
+[Sem Serviço] bit NULL DEFAULT 0,
 [Código Cliente] int NULL,
 [Ordem Nota Fiscal] int NULL,
 [COO] int NULL,
@@ -6958,9 +6958,13 @@ CREATE PROCEDURE [Clientes_Inserir_Registro]
 @TelefoneComercial_60 varchar(255) = NULL,
 @Emailalternativo_61 varchar(255) = NULL,
 @TipoPessoa_62 int = NULL,
-@TelefoneCelular_63 varchar(255) = NULL
+@TelefoneCelular_63 varchar(255) = NULL,
+@FidelidadeWeb_64 bit = NULL,
+@SolicitarCPFNota_65 bit = NULL,
+@CpfNoCupomFiscalFidelidade_66 bit = NULL,
+@NomeTimeFutebol_67 varchar(255) = NULL
 AS
-INSERT INTO [Clientes] ([Nome Cliente], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDD], [Telefone], [Fax], [Email], [RG], [CPF], [Cartão de Crédito], [Nº Cartão], [Cheque Sem Fundo], [Data Nascimento], [Tipo], [Mala Direta], [Observação], [Fidelidade], [Homem], [Não aceitar Pendura], [Taxa Entraga], [www], [Desconto], [Limite], [Loja], [CGC], [Inscricao_Estadual], [GUID], [CodigoExterno], [Observacao Bloqueia], [Deletado], [Cliente Especial], [Texto Sugestão], [Código Segurança Cartão], [Validade Cartão], [Tipo Midia], [Tipo Moradia], [Contador CEP], [Atualizado], [Novo], [CNPJ Empresa], [Nome Empresa], [Código Setor Empresa], [Nome Setor Empresa], [Código Tipo Funcionário], [Nome Tipo Funcionário], [Codigo], [Numero Cracha], [IBGE_Municipio], [IBGE UF], [Numero], [Complemento], [Codigo_Regiao], [Contato_Comercial], [DDD_Celular], [DDD_FAX], [DDD_Comercial], [Telefone_comercial], [Email_Alternativo], [Tipo_Pessoa], [Telefone_Celular]) VALUES (@Nome_Cliente_1, @Operador_2, @Endereco_3, @Bairro_4, @Cidade_5, @Estado_6, @CEP_7, @DDD_8, @Telefone_9, @Fax_10, @Email_11, @RG_12, @CPF_13, @Cartao_Credito_14, @Nº_Cartao_15, @Cheque_Sem_Fundo_16, @Data_Nascimento_17, @Tipo_18, @Mala_Direta_19, @Observacao_20, @Fidelidade_21, @Homem_22, @Nao_Aceitar_Pendura_23, @Taxa_Entraga_24, @www_25, @Desconto_26, @Limite_27, @Loja_28, @CGC_29, @Inscricao_Estadual_30, @GUID_31, @Codigo_Externo_32, @Observacao_Bloqueia_33, @Deletado_34, @ClienteEspecial_35, @TextoSugestao_36, @Codigo_Seguranca_Cartao_37, @Validade_Cartao_38, @Tipo_Midia_39, @Tipo_Moradia_40, @Contador_CEP_41, @Atualizado_42, @Novo_43, @CNPJ_Empresa_44, @Nome_Empresa_45, @Código_Setor_Empresa_46, @Nome_Setor_Empresa_47, @Código_Tipo_Funcionário_48, @Nome_Tipo_Funcionário_49, @Codigo_0, @Numero_Cracha_50, @IBGE_Municipio_51, @IBGE_UF_52, @Numero_53, @Complemento_54, @CodigoRegiao_55, @ContatoComercial_56, @DDDCelular_57, @DDDFax_58, @DDDComercial_59, @TelefoneComercial_60, @Emailalternativo_61, @TipoPessoa_62, @TelefoneCelular_63)
+INSERT INTO [Clientes] ([Nome Cliente], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDD], [Telefone], [Fax], [Email], [RG], [CPF], [Cartão de Crédito], [Nº Cartão], [Cheque Sem Fundo], [Data Nascimento], [Tipo], [Mala Direta], [Observação], [Fidelidade], [Homem], [Não aceitar Pendura], [Taxa Entraga], [www], [Desconto], [Limite], [Loja], [CGC], [Inscricao_Estadual], [GUID], [CodigoExterno], [Observacao Bloqueia], [Deletado], [Cliente Especial], [Texto Sugestão], [Código Segurança Cartão], [Validade Cartão], [Tipo Midia], [Tipo Moradia], [Contador CEP], [Atualizado], [Novo], [CNPJ Empresa], [Nome Empresa], [Código Setor Empresa], [Nome Setor Empresa], [Código Tipo Funcionário], [Nome Tipo Funcionário], [Codigo], [Numero Cracha], [IBGE_Municipio], [IBGE UF], [Numero], [Complemento], [Codigo_Regiao], [Contato_Comercial], [DDD_Celular], [DDD_FAX], [DDD_Comercial], [Telefone_comercial], [Email_Alternativo], [Tipo_Pessoa], [Telefone_Celular], [FidelidadeWeb], [SolicitarCPFNota], [CpfNoCupomFiscalFidelidade], [NomeTimeFutebol]) VALUES (@Nome_Cliente_1, @Operador_2, @Endereco_3, @Bairro_4, @Cidade_5, @Estado_6, @CEP_7, @DDD_8, @Telefone_9, @Fax_10, @Email_11, @RG_12, @CPF_13, @Cartao_Credito_14, @Nº_Cartao_15, @Cheque_Sem_Fundo_16, @Data_Nascimento_17, @Tipo_18, @Mala_Direta_19, @Observacao_20, @Fidelidade_21, @Homem_22, @Nao_Aceitar_Pendura_23, @Taxa_Entraga_24, @www_25, @Desconto_26, @Limite_27, @Loja_28, @CGC_29, @Inscricao_Estadual_30, @GUID_31, @Codigo_Externo_32, @Observacao_Bloqueia_33, @Deletado_34, @ClienteEspecial_35, @TextoSugestao_36, @Codigo_Seguranca_Cartao_37, @Validade_Cartao_38, @Tipo_Midia_39, @Tipo_Moradia_40, @Contador_CEP_41, @Atualizado_42, @Novo_43, @CNPJ_Empresa_44, @Nome_Empresa_45, @Código_Setor_Empresa_46, @Nome_Setor_Empresa_47, @Código_Tipo_Funcionário_48, @Nome_Tipo_Funcionário_49, @Codigo_0, @Numero_Cracha_50, @IBGE_Municipio_51, @IBGE_UF_52, @Numero_53, @Complemento_54, @CodigoRegiao_55, @ContatoComercial_56, @DDDCelular_57, @DDDFax_58, @DDDComercial_59, @TelefoneComercial_60, @Emailalternativo_61, @TipoPessoa_62, @TelefoneCelular_63, @FidelidadeWeb_64, @SolicitarCPFNota_65, @CpfNoCupomFiscalFidelidade_66, @NomeTimeFutebol_67)
 GO
 CREATE PROCEDURE [Clientes_Inserir_Registro_Ferramentas]
 @drSQL2Col varchar(255) = NULL,
@@ -9869,8 +9873,9 @@ AS
 SELECT * FROM [Fechamento de Caixa] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Fechamento_Conta_Seleciona_Infos]
+@Mesa int = NULL
 AS
-SELECT * FROM [Fechamento de Caixa]
+SELECT TOP 1 [Nº Cupom], [Nº Pessoas], [Valor Desconto], [Sem Serviço], [Nº Cupom Central], [ValorDescontoCombo], [ValorDescontoFidelidade] FROM [Contas Fechadas] WHERE [Mesa] = @Mesa ORDER BY [Data/Hora Fechamento] DESC
 GO
 CREATE PROCEDURE [Fechamento_Conta_Seleciona_Produtos]
 @Mesa int = NULL

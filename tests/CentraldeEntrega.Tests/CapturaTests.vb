@@ -36,6 +36,16 @@ Public Class CapturaTests
         Return tabela
     End Function
 
+    Private Shared Function Local_(ByVal sql As String) As DataTable
+        Dim tabela As New DataTable
+        Using cn As New SqlClient.SqlConnection("data source=localhost;database=MISTERCHEFNET; UID=sa; pwd=;Pooling = false")
+            Using da As New SqlClient.SqlDataAdapter(sql, cn)
+                da.Fill(tabela)
+            End Using
+        End Using
+        Return tabela
+    End Function
+
     ' the form after its constructor: settings, the operator signed in (his code and password
     ' are the web service's user), terminal 105 and its delivery table
     Private Shared Function Principal() As Central_de_Entrega.FRM_Principal
@@ -86,6 +96,44 @@ Public Class CapturaTests
         Finally
             tela.Dispose()
             Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] IN (" & Cupom & ", " & Cupom + 1 & ")")
+        End Try
+    End Sub
+    ' J-067-1: the capture pass's load step reads a seeded order and its customer from the central,
+    ' sells its item on the store's delivery table, records the customer and closes the account
+    <Fact>
+    Public Sub PedidoDaCentralVendidoNaMesaDeEntrega()
+        Dim cliente = Cupom
+        Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
+        Central_("DELETE FROM [Clientes] WHERE [Código Cliente] = " & cliente & " AND [Loja] = 1")
+        Central_("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone], [Endereço], [Numero], [Bairro]) VALUES (" & cliente & ", 1, 'MARIA ENTREGA', '32220000', 'RUA A', 10, 'CENTRO')")
+        Central_("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros], [Entrega Dinheiro]) VALUES " &
+                 "(-1, " & Cupom & ", " & Produto & ", 'PIZZA ENTREGA', 1, 42.5, 'ENTREGA ABERTA', 0, 1, 1, " & cliente & ", 1, 1, 42.5)")
+        Local_("DELETE FROM [Movimentação] WHERE [MESA] = -105 OR [Nº Cupom Entrega central] = " & Cupom)
+        Local_("DELETE FROM [Contas Fechadas] WHERE [Mesa] = -105 OR [Nº Cupom Central] = " & Cupom)
+        Local_("DELETE FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA'")
+        Local_("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+        Local_("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+               "VALUES (" & Produto & ", 'PIZZA ENTREGA', 42.5, 1, 0, 'F', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+        Dim tela = Principal()
+        Try
+            Dim tipo = GetType(Central_de_Entrega.FRM_Principal)
+            Dim ok As Boolean
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() ok = CBool(tipo.GetMethod("PedidoCarrega", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, Type.EmptyTypes, Nothing).Invoke(tela, Nothing)))
+            Assert.True(ok, String.Join(" | ", mensagens))
+            Assert.Equal(1, Local_("SELECT * FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA' AND [Telefone] = '32220000'").Rows.Count)
+            Dim vendidos = Local_("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom & " AND [Código Produto] = " & Produto)
+            Assert.Equal(1, vendidos.Rows.Count)
+            Assert.Equal(-8888, CInt(vendidos.Rows(0)("MESA")))
+            Assert.Equal(1, Local_("SELECT * FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom & " AND [Mesa] = -8888").Rows.Count)
+            Assert.Equal(1, Central_("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom & " AND [Capturado] = 1").Rows.Count)
+        Finally
+            tela.Dispose()
+            Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
+            Central_("DELETE FROM [Clientes] WHERE [Código Cliente] = " & cliente & " AND [Loja] = 1")
+            Local_("DELETE FROM [Movimentação] WHERE [MESA] = -105 OR [Nº Cupom Entrega central] = " & Cupom)
+            Local_("DELETE FROM [Contas Fechadas] WHERE [Mesa] = -105 OR [Nº Cupom Central] = " & Cupom)
+            Local_("DELETE FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA'")
+            Local_("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
         End Try
     End Sub
 End Class
