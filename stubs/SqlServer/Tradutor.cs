@@ -137,6 +137,14 @@ class Tradutor : TSqlFragmentVisitor
         for (int i = 0; i < q.SelectElements.Count; i++)
             if (q.SelectElements[i] is SelectScalarExpression s && s.ColumnName == null && s.Expression is not ColumnReferenceExpression)
             {
+                // a column in parentheses (DISTINCT(P.[Cupom])) keeps the column's name, as SQL Server names it
+                var dentro = s.Expression;
+                while (dentro is ParenthesisExpression pe) dentro = pe.Expression;
+                if (dentro is ColumnReferenceExpression cr && cr.MultiPartIdentifier != null)
+                {
+                    Regra(s, () => T(s.Expression) + " AS " + Q(cr.MultiPartIdentifier.Identifiers[^1].Value));
+                    continue;
+                }
                 int n = i; Forcar("__sem_nome" + n, s.Expression);
                 Regra(s, () => T(s.Expression) + " AS " + Q("__sem_nome" + n));
             }
