@@ -120,3 +120,54 @@ AS
 UPDATE [Movimentação] SET [MESA] = @Mesa WHERE [Nº Cupom Entrega] = @Cupom
 UPDATE [Contas Fechadas] SET [Mesa] = @Mesa WHERE [Nº Cupom] = @Cupom
 GO
+-- the central's record of the items of an order it cancelled, for the store the order went to
+-- (067's capture pass reads it through the central web service and removes it when applied)
+CREATE TABLE [Pedidos Cancelados Central Entrega] (
+[Cupom] int NULL,
+[Loja Destino] int NULL,
+[Contador Inteiro] int NULL,
+[Motivo] varchar(255) NULL,
+[Operador] varchar(100) NULL,
+[Data/Hora Exclusao] datetime NULL
+)
+GO
+CREATE PROCEDURE [Seleciona_Produtos_Cancelamento_Conta_Central_Entrega]
+@Cupom int = NULL
+AS
+-- the items of a central order (its central cupom) already printed at their production points,
+-- for the cancellation slip each point gets when the central cancels the whole order
+SELECT [Nome Produto], [Quantidade], [Local Impressão] FROM [Movimentação] WHERE [Nº Cupom Entrega central] = @Cupom AND [Impresso] = 1
+GO
+-- a cancelled account (ClasseFuncoesGerais.NumeroCancelaConta), its arguments in the caller's order
+CREATE PROCEDURE [Contas_Inserir_Cancelamento]
+@Cupom int = NULL,
+@Mesa int = NULL,
+@Operador varchar(100) = NULL,
+@Periodo int = NULL,
+@Telefone varchar(100) = NULL,
+@Motivo varchar(255) = NULL,
+@Pessoas int = NULL,
+@Valor money = NULL,
+@Codigo_Cliente int = NULL,
+@Loja int = NULL,
+@Sequencia_Mesa int = NULL,
+@Data_Hora datetime = NULL,
+@Data_Caixa datetime = NULL,
+@Table_Local bit = NULL,
+@Caixa int = NULL,
+@Tipo_Pagamento varchar(100) = NULL,
+@Automatico bit = NULL,
+@COO int = NULL,
+@Setor varchar(100) = NULL,
+@Loja_Cliente int = NULL,
+@Nome_Cliente_Balcao varchar(255) = NULL,
+@Guid_Venda varchar(100) = NULL,
+@Numero_Serie_ECF varchar(100) = NULL,
+@Guid_NFe varchar(100) = NULL,
+@Chave_CFe varchar(100) = NULL,
+@Venda_SAT bit = NULL,
+@Chave_CFe_Cancelamento varchar(100) = NULL
+AS
+-- unused: @Periodo, @Telefone, @Pessoas, @Sequencia_Mesa, @Table_Local, @Caixa, @Tipo_Pagamento, @Automatico, @COO, @Setor, @Nome_Cliente_Balcao, @Guid_Venda, @Numero_Serie_ECF, @Guid_NFe, @Chave_CFe, @Venda_SAT, @Chave_CFe_Cancelamento (the table keeps no column for them)
+INSERT INTO [Contas Canceladas] ([Nº Cupom], [Mesa], [Operador], [Motivo], [Valor], [Código Cliente], [Loja Cliente], [Loja], [Data/Hora Cancelamento], [Data Caixa]) VALUES (@Cupom, @Mesa, @Operador, @Motivo, @Valor, @Codigo_Cliente, @Loja_Cliente, @Loja, @Data_Hora, @Data_Caixa)
+GO

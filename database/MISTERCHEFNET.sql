@@ -2095,7 +2095,12 @@ CREATE TABLE [Contas Canceladas] (
 [Data/Hora Cancelamento] datetime NULL,
 [Loja] int NULL,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Nº Cupom] int NULL,
+[Mesa] int NULL,
+[Operador] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
+[Valor] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Contas Canceladas Local] (
@@ -2116,6 +2121,7 @@ CREATE TABLE [Contas Fechadas] (
 [Valor Desconto] decimal(18,4) NULL,
 [Operador] varchar(100) NULL,
 [Período] varchar(100) NULL,
+[Telefone] varchar(100) NULL,
 [Numero Sequencia] int NULL,
 [Operador Desconto] varchar(100) NULL,
 [Motivo Desconto] varchar(255) NULL,
@@ -9834,8 +9840,9 @@ AS
 SELECT * FROM [Fechamento de Caixa]
 GO
 CREATE PROCEDURE [Fechamento_Conta_Delete]
+@Mesa int = NULL
 AS
-DELETE FROM [Fechamento de Caixa]
+DELETE FROM [Contas Fechadas] WHERE [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Fechamento_Conta_Mesa_Cartao]
 @Nº_Cupom int = NULL,
@@ -13997,7 +14004,7 @@ GO
 CREATE PROCEDURE [Vendas_Calcula_Subtotal]
 @MesaBalcao decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+SELECT ISNULL(SUM([Quantidade] * [Preço]), 0) AS [Subtotal] FROM [Movimentação] WHERE [MESA] = @MesaBalcao
 GO
 CREATE PROCEDURE [Vendas_Cartao_Verifica_Cartao_Gerado]
 AS
@@ -14017,7 +14024,7 @@ CREATE PROCEDURE [Vendas_Deleta_Produto_Movimentacao]
 @Encerrado bit = NULL,
 @EspecialDelete bit = NULL
 AS
-DELETE FROM [Movimentação] WHERE [Contador] = @Contador AND [Encerrado] = @Encerrado
+DELETE FROM [Movimentação] WHERE [MESA] = @arzMesa AND [Contador Inteiros] = @Contador
 GO
 CREATE PROCEDURE [Vendas_Especiais_Insert]
 @arzMesa decimal(18,4) = NULL,

@@ -98,28 +98,44 @@ Public Class CapturaTests
             Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] IN (" & Cupom & ", " & Cupom + 1 & ")")
         End Try
     End Sub
-    ' J-067-1: the capture pass's load step reads a seeded order and its customer from the central,
-    ' sells its item on the store's delivery table, records the customer and closes the account
-    <Fact>
-    Public Sub PedidoDaCentralVendidoNaMesaDeEntrega()
-        Dim cliente = Cupom
-        Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
-        Central_("DELETE FROM [Clientes] WHERE [Código Cliente] = " & cliente & " AND [Loja] = 1")
-        Central_("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone], [Endereço], [Numero], [Bairro]) VALUES (" & cliente & ", 1, 'MARIA ENTREGA', '32220000', 'RUA A', 10, 'CENTRO')")
+
+    ' a central order (one item, its customer) waiting for this store; the store's rows of it cleared
+    Private Shared Sub SemeiaPedido()
+        LimpaPedido()
+        Central_("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone], [Endereço], [Numero], [Bairro]) VALUES (" & Cupom & ", 1, 'MARIA ENTREGA', '32220000', 'RUA A', 10, 'CENTRO')")
         Central_("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros], [Entrega Dinheiro]) VALUES " &
-                 "(-1, " & Cupom & ", " & Produto & ", 'PIZZA ENTREGA', 1, 42.5, 'ENTREGA ABERTA', 0, 1, 1, " & cliente & ", 1, 1, 42.5)")
+                 "(-1, " & Cupom & ", " & Produto & ", 'PIZZA ENTREGA', 1, 42.5, 'ENTREGA ABERTA', 0, 1, 1, " & Cupom & ", 1, 1, 42.5)")
+        Local_("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+               "VALUES (" & Produto & ", 'PIZZA ENTREGA', 42.5, 1, 0, 'F', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+    End Sub
+
+    Private Shared Sub LimpaPedido()
+        Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
+        Central_("DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cupom & " AND [Loja] = 1")
+        Central_("DELETE FROM [Pedidos Cancelados Central Entrega] WHERE [Cupom] = " & Cupom)
         Local_("DELETE FROM [Movimentação] WHERE [MESA] = -105 OR [Nº Cupom Entrega central] = " & Cupom)
         Local_("DELETE FROM [Contas Fechadas] WHERE [Mesa] = -105 OR [Nº Cupom Central] = " & Cupom)
         Local_("DELETE FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA'")
         Local_("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
-        Local_("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
-               "VALUES (" & Produto & ", 'PIZZA ENTREGA', 42.5, 1, 0, 'F', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+        Local_("DELETE FROM [Contas Canceladas] WHERE [Mesa] = -105")
+    End Sub
+
+    ' runs one step of the capture pass (PedidoCarrega, PedidoDelete ...) on the form, closing its messages
+    Private Shared Sub Passo(ByVal tela As Central_de_Entrega.FRM_Principal, ByVal nome As String)
+        Dim ok As Boolean
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() ok = CBool(GetType(Central_de_Entrega.FRM_Principal).GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, Type.EmptyTypes, Nothing).Invoke(tela, Nothing)))
+        Assert.True(ok, nome & ": " & String.Join(" | ", mensagens))
+    End Sub
+
+    ' J-067-1: the capture pass's load step reads a seeded order and its customer from the central,
+    ' sells its item on the store's delivery table, records the customer, closes the account and
+    ' sends the order out for delivery (table -8888); the central marks it captured
+    <Fact>
+    Public Sub PedidoDaCentralVendidoNaMesaDeEntrega()
+        SemeiaPedido()
         Dim tela = Principal()
         Try
-            Dim tipo = GetType(Central_de_Entrega.FRM_Principal)
-            Dim ok As Boolean
-            Dim mensagens = Ambiente.FechandoMensagens(Sub() ok = CBool(tipo.GetMethod("PedidoCarrega", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, Type.EmptyTypes, Nothing).Invoke(tela, Nothing)))
-            Assert.True(ok, String.Join(" | ", mensagens))
+            Passo(tela, "PedidoCarrega")
             Assert.Equal(1, Local_("SELECT * FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA' AND [Telefone] = '32220000'").Rows.Count)
             Dim vendidos = Local_("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom & " AND [Código Produto] = " & Produto)
             Assert.Equal(1, vendidos.Rows.Count)
@@ -128,12 +144,28 @@ Public Class CapturaTests
             Assert.Equal(1, Central_("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom & " AND [Capturado] = 1").Rows.Count)
         Finally
             tela.Dispose()
+            LimpaPedido()
+        End Try
+    End Sub
+
+    ' J-067-2: an order the central cancelled whole (its rows gone there, a cancellation row for
+    ' this store left) loses its items and its account at the store; the cancellation row is removed
+    <Fact>
+    Public Sub PedidoCanceladoNaCentralCanceladoNaLoja()
+        SemeiaPedido()
+        Dim tela = Principal()
+        Try
+            Passo(tela, "PedidoCarrega")
             Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
-            Central_("DELETE FROM [Clientes] WHERE [Código Cliente] = " & cliente & " AND [Loja] = 1")
-            Local_("DELETE FROM [Movimentação] WHERE [MESA] = -105 OR [Nº Cupom Entrega central] = " & Cupom)
-            Local_("DELETE FROM [Contas Fechadas] WHERE [Mesa] = -105 OR [Nº Cupom Central] = " & Cupom)
-            Local_("DELETE FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA'")
-            Local_("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+            Central_("INSERT INTO [Pedidos Cancelados Central Entrega] ([Cupom], [Loja Destino], [Contador Inteiro], [Motivo], [Operador], [Data/Hora Exclusao]) VALUES (" & Cupom & ", 1, 1, 'CLIENTE DESISTIU', '1', GETDATE())")
+            Passo(tela, "PedidoDelete")
+            Assert.Equal(0, Local_("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom & " AND [MESA] IN (-105, -8888)").Rows.Count)
+            Assert.Equal(0, Local_("SELECT * FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom).Rows.Count)
+            Assert.Equal(1, Local_("SELECT * FROM [Contas Canceladas] WHERE [Mesa] = -105 AND [Motivo] = 'CLIENTE DESISTIU'").Rows.Count)
+            Assert.Equal(0, Central_("SELECT * FROM [Pedidos Cancelados Central Entrega] WHERE [Cupom] = " & Cupom).Rows.Count)
+        Finally
+            tela.Dispose()
+            LimpaPedido()
         End Try
     End Sub
 End Class
