@@ -4555,7 +4555,14 @@ CREATE TABLE [Operacao Central de Entrega] (
 [Nº Cupom] int NULL,
 [Pedido Bloqueado] bit NULL DEFAULT 0,
 [Pedido Nao Bloqueado] bit NULL DEFAULT 0,
-[Pedido Expedido] bit NULL DEFAULT 0
+[Pedido Expedido] bit NULL DEFAULT 0,
+[Contador] int IDENTITY(1,1) NOT NULL,
+[Loja Destino] int NULL,
+[Saida de Motoqueiro] bit NULL DEFAULT 0,
+[Cancelamento de Saida de Motoqueiro] bit NULL DEFAULT 0,
+[Cancelamento de Retirada Balcao] bit NULL DEFAULT 0,
+[Bloqueio do Pedido] bit NULL DEFAULT 0,
+[Desbloqueio do Pedido] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Operadoras] (
@@ -11899,7 +11906,7 @@ CREATE PROCEDURE [Operacao_Central_Entrega_Delete]
 @Pedido_Expedido bit = NULL,
 @PedidoDesbloqueia bit = NULL
 AS
-DELETE FROM [Operacao Central de Entrega] WHERE [Pedido Bloqueado] = @Pedido_Bloqueado AND [Pedido Nao Bloqueado] = @Pedido_Nao_Bloqueado AND [Pedido Expedido] = @Pedido_Expedido
+DELETE FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = @NumeroCupom AND [Loja Destino] = @NumeroLoja AND ISNULL([Saida de Motoqueiro], 0) = @SaidaEntregador AND ISNULL([Cancelamento de Saida de Motoqueiro], 0) = @SaidaCancelamento AND ISNULL([Cancelamento de Retirada Balcao], 0) = @RetiradaCancelamento AND ISNULL([Bloqueio do Pedido], 0) = @BloqueiaPedido AND ISNULL([Pedido Bloqueado], 0) = @Pedido_Bloqueado AND ISNULL([Pedido Nao Bloqueado], 0) = @Pedido_Nao_Bloqueado AND ISNULL([Pedido Expedido], 0) = @Pedido_Expedido AND ISNULL([Desbloqueio do Pedido], 0) = @PedidoDesbloqueia
 GO
 CREATE PROCEDURE [Operacao_Central_Entrega_Insert]
 @NumeroCupom decimal(18,4) = NULL,
@@ -11913,7 +11920,7 @@ CREATE PROCEDURE [Operacao_Central_Entrega_Insert]
 @Pedido_Expedido bit = NULL,
 @PedidoDesbloqueia bit = NULL
 AS
-INSERT INTO [Operacao Central de Entrega] ([Pedido Bloqueado], [Pedido Nao Bloqueado], [Pedido Expedido]) VALUES (@Pedido_Bloqueado, @Pedido_Nao_Bloqueado, @Pedido_Expedido)
+INSERT INTO [Operacao Central de Entrega] ([Nº Cupom], [Loja Destino], [Saida de Motoqueiro], [Cancelamento de Saida de Motoqueiro], [Cancelamento de Retirada Balcao], [Bloqueio do Pedido], [Pedido Bloqueado], [Pedido Nao Bloqueado], [Pedido Expedido], [Desbloqueio do Pedido]) VALUES (@NumeroCupom, @NumeroLoja, @SaidaEntregador, @SaidaCancelamento, @RetiradaCancelamento, @BloqueiaPedido, @Pedido_Bloqueado, @Pedido_Nao_Bloqueado, @Pedido_Expedido, @PedidoDesbloqueia)
 GO
 CREATE PROCEDURE [ORCAMENTO_Excluir_Item]
 @Orcamento_Atual decimal(18,4) = NULL,

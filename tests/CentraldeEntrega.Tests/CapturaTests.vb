@@ -113,6 +113,7 @@ Public Class CapturaTests
         Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
         Central_("DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cupom & " AND [Loja] = 1")
         Central_("DELETE FROM [Pedidos Cancelados Central Entrega] WHERE [Cupom] = " & Cupom)
+        Central_("DELETE FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = " & Cupom)
         Local_("DELETE FROM [Movimentação] WHERE [MESA] = -105 OR [Nº Cupom Entrega central] = " & Cupom)
         Local_("DELETE FROM [Contas Fechadas] WHERE [Mesa] = -105 OR [Nº Cupom Central] = " & Cupom)
         Local_("DELETE FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA'")
@@ -163,6 +164,26 @@ Public Class CapturaTests
             Assert.Equal(0, Local_("SELECT * FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom).Rows.Count)
             Assert.Equal(1, Local_("SELECT * FROM [Contas Canceladas] WHERE [Mesa] = -105 AND [Motivo] = 'CLIENTE DESISTIU'").Rows.Count)
             Assert.Equal(0, Central_("SELECT * FROM [Pedidos Cancelados Central Entrega] WHERE [Cupom] = " & Cupom).Rows.Count)
+        Finally
+            tela.Dispose()
+            LimpaPedido()
+        End Try
+    End Sub
+
+    ' J-067-6: the central asks to block a captured order (an operator edits it there): the store
+    ' takes the customer's lock, answers that the order is blocked and removes the request
+    <Fact>
+    Public Sub PedidoBloqueadoAPedidoDaCentral()
+        SemeiaPedido()
+        Dim tela = Principal()
+        Try
+            Passo(tela, "PedidoCarrega")
+            Central_("INSERT INTO [Operacao Central de Entrega] ([Nº Cupom], [Loja Destino], [Bloqueio do Pedido], [Desbloqueio do Pedido]) VALUES (" & Cupom & ", 1, 1, 0)")
+            Passo(tela, "PedidoBloqueia")
+            Dim operacoes = Central_("SELECT * FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = " & Cupom)
+            Assert.Equal(1, operacoes.Rows.Count)
+            Assert.True(CBool(operacoes.Rows(0)("Pedido Bloqueado")))
+            Assert.False(CBool(operacoes.Rows(0)("Bloqueio do Pedido")))
         Finally
             tela.Dispose()
             LimpaPedido()
