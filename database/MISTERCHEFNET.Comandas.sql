@@ -74,10 +74,11 @@ GO
 CREATE PROCEDURE [Saida_Entregador]
 @Pedido int = NULL,
 @Entregador varchar(100) = NULL,
-@Hora datetime = NULL
+@Hora datetime = NULL,
+@Tempo_Estimado int = NULL
 AS
--- unused: @Hora (the movement keeps the return's time only)
-UPDATE [Movimentação] SET [Nome Funcionário] = @Entregador, [Hora Retorno] = NULL WHERE [Nº Cupom Entrega] = @Pedido
+-- the time it left and the trip's estimate, when the caller sends them (the central's dispatch, 067)
+UPDATE [Movimentação] SET [Nome Funcionário] = @Entregador, [Hora Retorno] = NULL, [Horário Saída] = ISNULL(@Hora, [Horário Saída]), [Tempo Viagem] = ISNULL(@Tempo_Estimado, [Tempo Viagem]) WHERE [Nº Cupom Entrega] = @Pedido
 GO
 CREATE PROCEDURE [Entrada_Entregador]
 @Pedido int = NULL,

@@ -4187,7 +4187,7 @@ CREATE TABLE [Movimentação] (
 [Abateu Ponto] bit NULL DEFAULT 0,
 [Operador] varchar(100) NULL,
 [Pontos] decimal(18,4) NULL,
-[Horário Saída] decimal(18,4) NULL,
+[Horário Saída] datetime NULL,
 [Garçom] int NULL,
 [Hora Retorno] datetime NULL,
 [Tempo Viagem] int NULL,

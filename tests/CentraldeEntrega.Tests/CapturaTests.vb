@@ -119,6 +119,7 @@ Public Class CapturaTests
         Local_("DELETE FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA'")
         Local_("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
         Local_("DELETE FROM [Contas Canceladas] WHERE [Mesa] = -105")
+        Local_("DELETE FROM [Operacao Central de Entrega] WHERE [Loja Destino] = 1 AND [Saida de Motoqueiro] = 1")
     End Sub
 
     ' runs one step of the capture pass (PedidoCarrega, PedidoDelete ...) on the form, closing its messages
@@ -184,6 +185,28 @@ Public Class CapturaTests
             Assert.Equal(1, operacoes.Rows.Count)
             Assert.True(CBool(operacoes.Rows(0)("Pedido Bloqueado")))
             Assert.False(CBool(operacoes.Rows(0)("Bloqueio do Pedido")))
+        Finally
+            tela.Dispose()
+            LimpaPedido()
+        End Try
+    End Sub
+
+    ' J-067-4: a captured order leaves the store with its delivery person: the dispatch recorded at
+    ' the store reaches the central's order (delivery person, trip estimate) and the store's record goes
+    <Fact>
+    Public Sub SaidaDoEntregadorEnviadaACentral()
+        SemeiaPedido()
+        Dim tela = Principal()
+        Try
+            Passo(tela, "PedidoCarrega")
+            Dim local = CInt(Local_("SELECT [Nº Cupom Entrega] FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom).Rows(0)(0))
+            Local_("UPDATE [Movimentação] SET [Garçom] = 7, [Horário Saída] = GETDATE(), [Tempo Viagem] = 25 WHERE [Nº Cupom Entrega] = " & local)
+            Local_("INSERT INTO [Operacao Central de Entrega] ([Nº Cupom], [Loja Destino], [Saida de Motoqueiro]) VALUES (" & local & ", 1, 1)")
+            Passo(tela, "PedidoOperacao")
+            Dim central = Central_("SELECT [Nome Funcionário], [Tempo Viagem] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
+            Assert.Equal("7", CStr(central.Rows(0)("Nome Funcionário")))
+            Assert.Equal(25, CInt(central.Rows(0)("Tempo Viagem")))
+            Assert.Equal(0, Local_("SELECT * FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = " & local).Rows.Count)
         Finally
             tela.Dispose()
             LimpaPedido()
