@@ -212,4 +212,21 @@ Public Class CapturaTests
             LimpaPedido()
         End Try
     End Sub
+
+    ' J-067-5: the status pass records this store's status at the central and at the store
+    <Fact>
+    Public Sub StatusDaLojaGravadoNaCentralENaLoja()
+        Central_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
+        Local_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
+        Dim tela = Principal()
+        Try
+            Passo(tela, "PedidoStatus")
+            Assert.Equal(1, Central_("SELECT * FROM [Status CE] WHERE [Config Loja] = 1").Rows.Count)
+            Assert.Equal(1, Local_("SELECT * FROM [Status CE] WHERE [Config Loja] = 1").Rows.Count)
+        Finally
+            tela.Dispose()
+            Central_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
+            Local_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
+        End Try
+    End Sub
 End Class
