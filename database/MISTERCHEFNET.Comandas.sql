@@ -172,3 +172,9 @@ AS
 -- unused: @Periodo, @Telefone, @Pessoas, @Sequencia_Mesa, @Table_Local, @Caixa, @Tipo_Pagamento, @Automatico, @COO, @Setor, @Nome_Cliente_Balcao, @Guid_Venda, @Numero_Serie_ECF, @Guid_NFe, @Chave_CFe, @Venda_SAT, @Chave_CFe_Cancelamento (the table keeps no column for them)
 INSERT INTO [Contas Canceladas] ([Nº Cupom], [Mesa], [Operador], [Motivo], [Valor], [Código Cliente], [Loja Cliente], [Loja], [Data/Hora Cancelamento], [Data Caixa]) VALUES (@Cupom, @Mesa, @Operador, @Motivo, @Valor, @Codigo_Cliente, @Loja_Cliente, @Loja, @Data_Hora, @Data_Caixa)
 GO
+-- the register's opening still open (no closing), the latest first: its time, period, operator,
+-- change fund and register (067's cash check; the other programs' register screens)
+CREATE PROCEDURE [Fita_Caixa_Seleciona_Dados_Abertura]
+AS
+SELECT TOP 1 [Data/Hora Abertura], [Período Abertura], [Operador Abertura], [Troco], [Nº Caixa] FROM [Abertura Caixa] WHERE [Data/Hora Fechamento] IS NULL ORDER BY [Data/Hora Abertura] DESC
+GO

@@ -229,4 +229,37 @@ Public Class CapturaTests
             Local_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
         End Try
     End Sub
+
+    ' J-067-7: the cash check at start takes the register already open: its day and period become
+    ' the program's
+    <Fact>
+    Public Sub CaixaAbertoAdotadoNoInicio()
+        Local_("DELETE FROM [Abertura Caixa] WHERE [Operador Abertura] = 'CAIXA CE'")
+        Local_("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(day, 1, GETDATE()), 10, 'CAIXA CE', '3', 105)")
+        Dim tela = Principal()
+        Try
+            Config.ConfigPeriodo = "1"
+            Passo(tela, "ValidaCaixa")
+            Assert.Equal("3", Config.ConfigPeriodo)
+            Assert.Equal(Today.AddDays(1).ToShortDateString, Config.ConfigDataCaixa)
+            Assert.Equal("105", CStr(Config.ConfigCxUnificado))
+        Finally
+            tela.Dispose()
+            Local_("DELETE FROM [Abertura Caixa] WHERE [Operador Abertura] = 'CAIXA CE'")
+        End Try
+    End Sub
+
+    ' J-067-8: "Fim" ends the program's window
+    <Fact>
+    Public Sub FimFechaAJanela()
+        Dim tela = Principal()
+        Try
+            tela.Show()
+            Dim fim = CType(GetType(Central_de_Entrega.FRM_Principal).GetProperty("btnFim", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(tela), Windows.Forms.Control)
+            fim.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(fim, {EventArgs.Empty})
+            Assert.True(tela.IsDisposed OrElse Not tela.Visible)
+        Finally
+            tela.Dispose()
+        End Try
+    End Sub
 End Class
