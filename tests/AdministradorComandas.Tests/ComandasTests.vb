@@ -120,6 +120,40 @@ Public Class ComandasTests
         End Try
     End Sub
 
+    ' J-001-3: a table with items is open (its total and people sent back) and not closed; a table
+    ' with none is not open
+    <Fact>
+    Public Sub MesaAbertaENaoFechada()
+        Configura()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço]) VALUES " &
+                          "(" & Mesa & ", 1, '101', 'CHOPP 300ML', 2, 8.5, 1, 1)")
+        Try
+            Assert.StartsWith("1", Solicita("Aberto7.txt", CStr(Mesa)))
+            Assert.StartsWith("0", Solicita("Fechado7.txt", CStr(Mesa)))
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Assert.StartsWith("0", Solicita("Aberto8.txt", CStr(Mesa)))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        End Try
+    End Sub
+
+    ' J-001-8: the table map lists a table in use with its state
+    <Fact>
+    Public Sub MapaListaMesaOcupada()
+        Configura()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Gerado], [Situação], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros]) VALUES " &
+                          "(" & Mesa & ", 1, 0, 'CONSUMINDO', '101', 'CHOPP 300ML', 1, 8.5, 1)")
+        Try
+            Dim linhas = Solicita("Mapa7.txt", "").Split({vbCrLf}, StringSplitOptions.None)
+            Assert.Equal("1", linhas(0))
+            Assert.Contains(linhas, Function(l) l.StartsWith(CStr(Mesa)) AndAlso l.Contains("CONSUMINDO"))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        End Try
+    End Sub
+
     ' the settings the program reads at Load (ConfiguracaoMrCHEF), through its own ComCLS
     Private Shared Sub Configura()
         Dim comCls = CType(Modulo.GetField("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
