@@ -2130,7 +2130,12 @@ CREATE TABLE [Contas Canceladas] (
 [Data/Hora Cancelamento] datetime NULL,
 [Loja] int NULL,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Nº Cupom] int NULL,
+[Mesa] int NULL,
+[Operador] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
+[Valor] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Contas Canceladas Local] (
@@ -2147,13 +2152,14 @@ CREATE TABLE [Contas Fechadas] (
 [Nº Pessoas] int NULL,
 [Data/Hora Fechamento] datetime NULL,
 [Nº Cupom Central] int NULL,
-[Sem Serviço] decimal(18,4) NULL,
+[Sem Serviço] bit NULL DEFAULT 0,
 [Código Cliente] int NULL,
 [Ordem Nota Fiscal] int NULL,
 [COO] int NULL,
 [Valor Desconto] decimal(18,4) NULL,
 [Operador] varchar(100) NULL,
 [Período] varchar(100) NULL,
+[Telefone] varchar(100) NULL,
 [Numero Sequencia] int NULL,
 [Operador Desconto] varchar(100) NULL,
 [Motivo Desconto] varchar(255) NULL,
@@ -4291,7 +4297,7 @@ CREATE TABLE [Movimentação] (
 [Abateu Ponto] bit NULL DEFAULT 0,
 [Operador] varchar(100) NULL,
 [Pontos] decimal(18,4) NULL,
-[Horário Saída] decimal(18,4) NULL,
+[Horário Saída] datetime NULL,
 [Garçom] int NULL,
 [Hora Retorno] datetime NULL,
 [Tempo Viagem] int NULL,
@@ -4663,7 +4669,14 @@ CREATE TABLE [Operacao Central de Entrega] (
 [Nº Cupom] int NULL,
 [Pedido Bloqueado] bit NULL DEFAULT 0,
 [Pedido Nao Bloqueado] bit NULL DEFAULT 0,
-[Pedido Expedido] bit NULL DEFAULT 0
+[Pedido Expedido] bit NULL DEFAULT 0,
+[Contador] int IDENTITY(1,1) NOT NULL,
+[Loja Destino] int NULL,
+[Saida de Motoqueiro] bit NULL DEFAULT 0,
+[Cancelamento de Saida de Motoqueiro] bit NULL DEFAULT 0,
+[Cancelamento de Retirada Balcao] bit NULL DEFAULT 0,
+[Bloqueio do Pedido] bit NULL DEFAULT 0,
+[Desbloqueio do Pedido] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Operadoras] (
@@ -7122,9 +7135,13 @@ CREATE PROCEDURE [Clientes_Inserir_Registro]
 @TelefoneComercial_60 varchar(255) = NULL,
 @Emailalternativo_61 varchar(255) = NULL,
 @TipoPessoa_62 int = NULL,
-@TelefoneCelular_63 varchar(255) = NULL
+@TelefoneCelular_63 varchar(255) = NULL,
+@FidelidadeWeb_64 bit = NULL,
+@SolicitarCPFNota_65 bit = NULL,
+@CpfNoCupomFiscalFidelidade_66 bit = NULL,
+@NomeTimeFutebol_67 varchar(255) = NULL
 AS
-INSERT INTO [Clientes] ([Nome Cliente], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDD], [Telefone], [Fax], [Email], [RG], [CPF], [Cartão de Crédito], [Nº Cartão], [Cheque Sem Fundo], [Data Nascimento], [Tipo], [Mala Direta], [Observação], [Fidelidade], [Homem], [Não aceitar Pendura], [Taxa Entrega], [www], [Desconto], [Limite], [Loja], [CGC], [Inscricao_Estadual], [GUID], [CodigoExterno], [Observacao Bloqueia], [Deletado], [Cliente Especial], [Texto Sugestão], [Código Segurança Cartão], [Validade Cartão], [Tipo Midia], [Tipo Moradia], [Contador CEP], [Atualizado], [Novo], [CNPJ Empresa], [Nome Empresa], [Código Setor Empresa], [Nome Setor Empresa], [Código Tipo Funcionário], [Nome Tipo Funcionário], [Codigo], [Numero Cracha], [IBGE_Municipio], [IBGE UF], [Numero], [Complemento], [Codigo_Regiao], [Contato_Comercial], [DDD_Celular], [DDD_FAX], [DDD_Comercial], [Telefone_comercial], [Email_Alternativo], [Tipo_Pessoa], [Telefone_Celular]) VALUES (@Nome_Cliente_1, @Operador_2, @Endereco_3, @Bairro_4, @Cidade_5, @Estado_6, @CEP_7, @DDD_8, @Telefone_9, @Fax_10, @Email_11, @RG_12, @CPF_13, @Cartao_Credito_14, @Nº_Cartao_15, @Cheque_Sem_Fundo_16, @Data_Nascimento_17, @Tipo_18, @Mala_Direta_19, @Observacao_20, @Fidelidade_21, @Homem_22, @Nao_Aceitar_Pendura_23, @Taxa_Entraga_24, @www_25, @Desconto_26, @Limite_27, @Loja_28, @CGC_29, @Inscricao_Estadual_30, @GUID_31, @Codigo_Externo_32, @Observacao_Bloqueia_33, @Deletado_34, @ClienteEspecial_35, @TextoSugestao_36, @Codigo_Seguranca_Cartao_37, @Validade_Cartao_38, @Tipo_Midia_39, @Tipo_Moradia_40, @Contador_CEP_41, @Atualizado_42, @Novo_43, @CNPJ_Empresa_44, @Nome_Empresa_45, @Código_Setor_Empresa_46, @Nome_Setor_Empresa_47, @Código_Tipo_Funcionário_48, @Nome_Tipo_Funcionário_49, @Codigo_0, @Numero_Cracha_50, @IBGE_Municipio_51, @IBGE_UF_52, @Numero_53, @Complemento_54, @CodigoRegiao_55, @ContatoComercial_56, @DDDCelular_57, @DDDFax_58, @DDDComercial_59, @TelefoneComercial_60, @Emailalternativo_61, @TipoPessoa_62, @TelefoneCelular_63)
+INSERT INTO [Clientes] ([Nome Cliente], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDD], [Telefone], [Fax], [Email], [RG], [CPF], [Cartão de Crédito], [Nº Cartão], [Cheque Sem Fundo], [Data Nascimento], [Tipo], [Mala Direta], [Observação], [Fidelidade], [Homem], [Não aceitar Pendura], [Taxa Entrega], [www], [Desconto], [Limite], [Loja], [CGC], [Inscricao_Estadual], [GUID], [CodigoExterno], [Observacao Bloqueia], [Deletado], [Cliente Especial], [Texto Sugestão], [Código Segurança Cartão], [Validade Cartão], [Tipo Midia], [Tipo Moradia], [Contador CEP], [Atualizado], [Novo], [CNPJ Empresa], [Nome Empresa], [Código Setor Empresa], [Nome Setor Empresa], [Código Tipo Funcionário], [Nome Tipo Funcionário], [Codigo], [Numero Cracha], [IBGE_Municipio], [IBGE UF], [Numero], [Complemento], [Codigo_Regiao], [Contato_Comercial], [DDD_Celular], [DDD_FAX], [DDD_Comercial], [Telefone_comercial], [Email_Alternativo], [Tipo_Pessoa], [Telefone_Celular], [FidelidadeWeb], [SolicitarCPFNota], [CpfNoCupomFiscalFidelidade], [NomeTimeFutebol]) VALUES (@Nome_Cliente_1, @Operador_2, @Endereco_3, @Bairro_4, @Cidade_5, @Estado_6, @CEP_7, @DDD_8, @Telefone_9, @Fax_10, @Email_11, @RG_12, @CPF_13, @Cartao_Credito_14, @Nº_Cartao_15, @Cheque_Sem_Fundo_16, @Data_Nascimento_17, @Tipo_18, @Mala_Direta_19, @Observacao_20, @Fidelidade_21, @Homem_22, @Nao_Aceitar_Pendura_23, @Taxa_Entraga_24, @www_25, @Desconto_26, @Limite_27, @Loja_28, @CGC_29, @Inscricao_Estadual_30, @GUID_31, @Codigo_Externo_32, @Observacao_Bloqueia_33, @Deletado_34, @ClienteEspecial_35, @TextoSugestao_36, @Codigo_Seguranca_Cartao_37, @Validade_Cartao_38, @Tipo_Midia_39, @Tipo_Moradia_40, @Contador_CEP_41, @Atualizado_42, @Novo_43, @CNPJ_Empresa_44, @Nome_Empresa_45, @Código_Setor_Empresa_46, @Nome_Setor_Empresa_47, @Código_Tipo_Funcionário_48, @Nome_Tipo_Funcionário_49, @Codigo_0, @Numero_Cracha_50, @IBGE_Municipio_51, @IBGE_UF_52, @Numero_53, @Complemento_54, @CodigoRegiao_55, @ContatoComercial_56, @DDDCelular_57, @DDDFax_58, @DDDComercial_59, @TelefoneComercial_60, @Emailalternativo_61, @TipoPessoa_62, @TelefoneCelular_63, @FidelidadeWeb_64, @SolicitarCPFNota_65, @CpfNoCupomFiscalFidelidade_66, @NomeTimeFutebol_67)
 GO
 CREATE PROCEDURE [Clientes_Inserir_Registro_Ferramentas]
 @drSQL2Col varchar(255) = NULL,
@@ -10047,8 +10064,9 @@ COUNT(DISTINCT [Nº Cupom Entrega]) AS [Entregas]
 FROM [Movimentação] WHERE ISNULL([Encerrado], 0) = 0
 GO
 CREATE PROCEDURE [Fechamento_Conta_Delete]
+@Mesa int = NULL
 AS
-DELETE FROM [Fechamento de Caixa]
+DELETE FROM [Contas Fechadas] WHERE [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Fechamento_Conta_Mesa_Cartao]
 @Nº_Cupom int = NULL,
@@ -10086,8 +10104,9 @@ AS
 SELECT * FROM [Fechamento de Caixa] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa) AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Fechamento_Conta_Seleciona_Infos]
+@Mesa int = NULL
 AS
-SELECT * FROM [Fechamento de Caixa]
+SELECT TOP 1 [Nº Cupom], [Nº Pessoas], [Valor Desconto], [Sem Serviço], [Nº Cupom Central], [ValorDescontoCombo], [ValorDescontoFidelidade] FROM [Contas Fechadas] WHERE [Mesa] = @Mesa ORDER BY [Data/Hora Fechamento] DESC
 GO
 CREATE PROCEDURE [Fechamento_Conta_Seleciona_Produtos]
 @Mesa int = NULL
@@ -12171,7 +12190,7 @@ CREATE PROCEDURE [Operacao_Central_Entrega_Delete]
 @Pedido_Expedido bit = NULL,
 @PedidoDesbloqueia bit = NULL
 AS
-DELETE FROM [Operacao Central de Entrega] WHERE [Pedido Bloqueado] = @Pedido_Bloqueado AND [Pedido Nao Bloqueado] = @Pedido_Nao_Bloqueado AND [Pedido Expedido] = @Pedido_Expedido
+DELETE FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = @NumeroCupom AND [Loja Destino] = @NumeroLoja AND ISNULL([Saida de Motoqueiro], 0) = @SaidaEntregador AND ISNULL([Cancelamento de Saida de Motoqueiro], 0) = @SaidaCancelamento AND ISNULL([Cancelamento de Retirada Balcao], 0) = @RetiradaCancelamento AND ISNULL([Bloqueio do Pedido], 0) = @BloqueiaPedido AND ISNULL([Pedido Bloqueado], 0) = @Pedido_Bloqueado AND ISNULL([Pedido Nao Bloqueado], 0) = @Pedido_Nao_Bloqueado AND ISNULL([Pedido Expedido], 0) = @Pedido_Expedido AND ISNULL([Desbloqueio do Pedido], 0) = @PedidoDesbloqueia
 GO
 CREATE PROCEDURE [Operacao_Central_Entrega_Insert]
 @NumeroCupom decimal(18,4) = NULL,
@@ -12185,7 +12204,7 @@ CREATE PROCEDURE [Operacao_Central_Entrega_Insert]
 @Pedido_Expedido bit = NULL,
 @PedidoDesbloqueia bit = NULL
 AS
-INSERT INTO [Operacao Central de Entrega] ([Pedido Bloqueado], [Pedido Nao Bloqueado], [Pedido Expedido]) VALUES (@Pedido_Bloqueado, @Pedido_Nao_Bloqueado, @Pedido_Expedido)
+INSERT INTO [Operacao Central de Entrega] ([Nº Cupom], [Loja Destino], [Saida de Motoqueiro], [Cancelamento de Saida de Motoqueiro], [Cancelamento de Retirada Balcao], [Bloqueio do Pedido], [Pedido Bloqueado], [Pedido Nao Bloqueado], [Pedido Expedido], [Desbloqueio do Pedido]) VALUES (@NumeroCupom, @NumeroLoja, @SaidaEntregador, @SaidaCancelamento, @RetiradaCancelamento, @BloqueiaPedido, @Pedido_Bloqueado, @Pedido_Nao_Bloqueado, @Pedido_Expedido, @PedidoDesbloqueia)
 GO
 CREATE PROCEDURE [ORCAMENTO_Excluir_Item]
 @NumeroOrcamento int = NULL,
@@ -14307,7 +14326,7 @@ GO
 CREATE PROCEDURE [Vendas_Calcula_Subtotal]
 @MesaBalcao decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+SELECT ISNULL(SUM([Quantidade] * [Preço]), 0) AS [Subtotal] FROM [Movimentação] WHERE [MESA] = @MesaBalcao
 GO
 CREATE PROCEDURE [Vendas_Cartao_Verifica_Cartao_Gerado]
 AS
@@ -14327,7 +14346,7 @@ CREATE PROCEDURE [Vendas_Deleta_Produto_Movimentacao]
 @Encerrado bit = NULL,
 @EspecialDelete bit = NULL
 AS
-DELETE FROM [Movimentação] WHERE [Contador] = @Contador AND [Encerrado] = @Encerrado
+DELETE FROM [Movimentação] WHERE [MESA] = @arzMesa AND [Contador Inteiros] = @Contador
 GO
 CREATE PROCEDURE [Vendas_Especiais_Insert]
 @arzMesa decimal(18,4) = NULL,

@@ -36,6 +36,16 @@ Public Class CapturaTests
         Return tabela
     End Function
 
+    Private Shared Function Local_(ByVal sql As String) As DataTable
+        Dim tabela As New DataTable
+        Using cn As New SqlClient.SqlConnection("data source=localhost;database=MISTERCHEFNET; UID=sa; pwd=;Pooling = false")
+            Using da As New SqlClient.SqlDataAdapter(sql, cn)
+                da.Fill(tabela)
+            End Using
+        End Using
+        Return tabela
+    End Function
+
     ' the form after its constructor: settings, the operator signed in (his code and password
     ' are the web service's user), terminal 105 and its delivery table
     Private Shared Function Principal() As Central_de_Entrega.FRM_Principal
@@ -86,6 +96,170 @@ Public Class CapturaTests
         Finally
             tela.Dispose()
             Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] IN (" & Cupom & ", " & Cupom + 1 & ")")
+        End Try
+    End Sub
+
+    ' a central order (one item, its customer) waiting for this store; the store's rows of it cleared
+    Private Shared Sub SemeiaPedido()
+        LimpaPedido()
+        Central_("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone], [Endereço], [Numero], [Bairro]) VALUES (" & Cupom & ", 1, 'MARIA ENTREGA', '32220000', 'RUA A', 10, 'CENTRO')")
+        Central_("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros], [Entrega Dinheiro]) VALUES " &
+                 "(-1, " & Cupom & ", " & Produto & ", 'PIZZA ENTREGA', 1, 42.5, 'ENTREGA ABERTA', 0, 1, 1, " & Cupom & ", 1, 1, 42.5)")
+        Local_("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+               "VALUES (" & Produto & ", 'PIZZA ENTREGA', 42.5, 1, 0, 'F', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+    End Sub
+
+    Private Shared Sub LimpaPedido()
+        Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
+        Central_("DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cupom & " AND [Loja] = 1")
+        Central_("DELETE FROM [Pedidos Cancelados Central Entrega] WHERE [Cupom] = " & Cupom)
+        Central_("DELETE FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = " & Cupom)
+        Local_("DELETE FROM [Movimentação] WHERE [MESA] = -105 OR [Nº Cupom Entrega central] = " & Cupom)
+        Local_("DELETE FROM [Contas Fechadas] WHERE [Mesa] = -105 OR [Nº Cupom Central] = " & Cupom)
+        Local_("DELETE FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA'")
+        Local_("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+        Local_("DELETE FROM [Contas Canceladas] WHERE [Mesa] = -105")
+        Local_("DELETE FROM [Operacao Central de Entrega] WHERE [Loja Destino] = 1 AND [Saida de Motoqueiro] = 1")
+    End Sub
+
+    ' runs one step of the capture pass (PedidoCarrega, PedidoDelete ...) on the form, closing its messages
+    Private Shared Sub Passo(ByVal tela As Central_de_Entrega.FRM_Principal, ByVal nome As String)
+        Dim ok As Boolean
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() ok = CBool(GetType(Central_de_Entrega.FRM_Principal).GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, Type.EmptyTypes, Nothing).Invoke(tela, Nothing)))
+        Assert.True(ok, nome & ": " & String.Join(" | ", mensagens))
+    End Sub
+
+    ' J-067-1: the capture pass's load step reads a seeded order and its customer from the central,
+    ' sells its item on the store's delivery table, records the customer, closes the account and
+    ' sends the order out for delivery (table -8888); the central marks it captured
+    <Fact>
+    Public Sub PedidoDaCentralVendidoNaMesaDeEntrega()
+        SemeiaPedido()
+        Dim tela = Principal()
+        Try
+            Passo(tela, "PedidoCarrega")
+            Assert.Equal(1, Local_("SELECT * FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA' AND [Telefone] = '32220000'").Rows.Count)
+            Dim vendidos = Local_("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom & " AND [Código Produto] = " & Produto)
+            Assert.Equal(1, vendidos.Rows.Count)
+            Assert.Equal(-8888, CInt(vendidos.Rows(0)("MESA")))
+            Assert.Equal(1, Local_("SELECT * FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom & " AND [Mesa] = -8888").Rows.Count)
+            Assert.Equal(1, Central_("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom & " AND [Capturado] = 1").Rows.Count)
+        Finally
+            tela.Dispose()
+            LimpaPedido()
+        End Try
+    End Sub
+
+    ' J-067-2: an order the central cancelled whole (its rows gone there, a cancellation row for
+    ' this store left) loses its items and its account at the store; the cancellation row is removed
+    <Fact>
+    Public Sub PedidoCanceladoNaCentralCanceladoNaLoja()
+        SemeiaPedido()
+        Dim tela = Principal()
+        Try
+            Passo(tela, "PedidoCarrega")
+            Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
+            Central_("INSERT INTO [Pedidos Cancelados Central Entrega] ([Cupom], [Loja Destino], [Contador Inteiro], [Motivo], [Operador], [Data/Hora Exclusao]) VALUES (" & Cupom & ", 1, 1, 'CLIENTE DESISTIU', '1', GETDATE())")
+            Passo(tela, "PedidoDelete")
+            Assert.Equal(0, Local_("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom & " AND [MESA] IN (-105, -8888)").Rows.Count)
+            Assert.Equal(0, Local_("SELECT * FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom).Rows.Count)
+            Assert.Equal(1, Local_("SELECT * FROM [Contas Canceladas] WHERE [Mesa] = -105 AND [Motivo] = 'CLIENTE DESISTIU'").Rows.Count)
+            Assert.Equal(0, Central_("SELECT * FROM [Pedidos Cancelados Central Entrega] WHERE [Cupom] = " & Cupom).Rows.Count)
+        Finally
+            tela.Dispose()
+            LimpaPedido()
+        End Try
+    End Sub
+
+    ' J-067-6: the central asks to block a captured order (an operator edits it there): the store
+    ' takes the customer's lock, answers that the order is blocked and removes the request
+    <Fact>
+    Public Sub PedidoBloqueadoAPedidoDaCentral()
+        SemeiaPedido()
+        Dim tela = Principal()
+        Try
+            Passo(tela, "PedidoCarrega")
+            Central_("INSERT INTO [Operacao Central de Entrega] ([Nº Cupom], [Loja Destino], [Bloqueio do Pedido], [Desbloqueio do Pedido]) VALUES (" & Cupom & ", 1, 1, 0)")
+            Passo(tela, "PedidoBloqueia")
+            Dim operacoes = Central_("SELECT * FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = " & Cupom)
+            Assert.Equal(1, operacoes.Rows.Count)
+            Assert.True(CBool(operacoes.Rows(0)("Pedido Bloqueado")))
+            Assert.False(CBool(operacoes.Rows(0)("Bloqueio do Pedido")))
+        Finally
+            tela.Dispose()
+            LimpaPedido()
+        End Try
+    End Sub
+
+    ' J-067-4: a captured order leaves the store with its delivery person: the dispatch recorded at
+    ' the store reaches the central's order (delivery person, trip estimate) and the store's record goes
+    <Fact>
+    Public Sub SaidaDoEntregadorEnviadaACentral()
+        SemeiaPedido()
+        Dim tela = Principal()
+        Try
+            Passo(tela, "PedidoCarrega")
+            Dim local = CInt(Local_("SELECT [Nº Cupom Entrega] FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom).Rows(0)(0))
+            Local_("UPDATE [Movimentação] SET [Garçom] = 7, [Horário Saída] = GETDATE(), [Tempo Viagem] = 25 WHERE [Nº Cupom Entrega] = " & local)
+            Local_("INSERT INTO [Operacao Central de Entrega] ([Nº Cupom], [Loja Destino], [Saida de Motoqueiro]) VALUES (" & local & ", 1, 1)")
+            Passo(tela, "PedidoOperacao")
+            Dim central = Central_("SELECT [Nome Funcionário], [Tempo Viagem] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
+            Assert.Equal("7", CStr(central.Rows(0)("Nome Funcionário")))
+            Assert.Equal(25, CInt(central.Rows(0)("Tempo Viagem")))
+            Assert.Equal(0, Local_("SELECT * FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = " & local).Rows.Count)
+        Finally
+            tela.Dispose()
+            LimpaPedido()
+        End Try
+    End Sub
+
+    ' J-067-5: the status pass records this store's status at the central and at the store
+    <Fact>
+    Public Sub StatusDaLojaGravadoNaCentralENaLoja()
+        Central_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
+        Local_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
+        Dim tela = Principal()
+        Try
+            Passo(tela, "PedidoStatus")
+            Assert.Equal(1, Central_("SELECT * FROM [Status CE] WHERE [Config Loja] = 1").Rows.Count)
+            Assert.Equal(1, Local_("SELECT * FROM [Status CE] WHERE [Config Loja] = 1").Rows.Count)
+        Finally
+            tela.Dispose()
+            Central_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
+            Local_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
+        End Try
+    End Sub
+
+    ' J-067-7: the cash check at start takes the register already open: its day and period become
+    ' the program's
+    <Fact>
+    Public Sub CaixaAbertoAdotadoNoInicio()
+        Local_("DELETE FROM [Abertura Caixa] WHERE [Operador Abertura] = 'CAIXA CE'")
+        Local_("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(day, 1, GETDATE()), 10, 'CAIXA CE', '3', 105)")
+        Dim tela = Principal()
+        Try
+            Config.ConfigPeriodo = "1"
+            Passo(tela, "ValidaCaixa")
+            Assert.Equal("3", Config.ConfigPeriodo)
+            Assert.Equal(Today.AddDays(1).ToShortDateString, Config.ConfigDataCaixa)
+            Assert.Equal("105", CStr(Config.ConfigCxUnificado))
+        Finally
+            tela.Dispose()
+            Local_("DELETE FROM [Abertura Caixa] WHERE [Operador Abertura] = 'CAIXA CE'")
+        End Try
+    End Sub
+
+    ' J-067-8: "Fim" ends the program's window
+    <Fact>
+    Public Sub FimFechaAJanela()
+        Dim tela = Principal()
+        Try
+            tela.Show()
+            Dim fim = CType(GetType(Central_de_Entrega.FRM_Principal).GetProperty("btnFim", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(tela), Windows.Forms.Control)
+            fim.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(fim, {EventArgs.Empty})
+            Assert.True(tela.IsDisposed OrElse Not tela.Visible)
+        Finally
+            tela.Dispose()
         End Try
     End Sub
 End Class
