@@ -12716,11 +12716,6 @@ CREATE PROCEDURE [Proc_Rel_12_ProdutoCMV]
 AS
 SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data/Hora Venda] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
 GO
-CREATE PROCEDURE [Proc_Rel_1_VendasProdutos]
-@DataInicio varchar(255) = NULL
-AS
-SELECT * FROM [Movimentação]
-GO
 CREATE PROCEDURE [Proc_Rel_21_ContasAPagar]
 @Data1 datetime = NULL,
 @Data2 datetime = NULL,

@@ -1,0 +1,101 @@
+Imports System.Windows.Forms
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
+
+''' <summary>
+''' The reports of Relatórios ▸ Descritivos (J-054-124..148): FRM_Relatorios lists them by number,
+''' the chosen one opens, filters by store and period and fills its grid from its Proc_Rel_N, behind
+''' the licence check, on rows the test seeds.
+''' </summary>
+Public Class RelatoriosTests
+    Implements IDisposable
+
+    Private Const Dia As String = "2026-11-03"
+
+    Public Sub New()
+        Tela.Retaguarda()
+        Licenca_Multilojas = False
+        Limpa()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE I32%'")
+    End Sub
+
+    ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
+    Private Shared Function AbreRelatorio(Of T As Form)(ByVal numero As String, ByVal passos As Action(Of T)) As List(Of String)
+        Return Tela.Abre(Of T)(
+            Sub()
+                Dim lista As New FRM_Relatorios
+                lista.Show()
+                Try
+                    Dim grade = CType(Tela.Membro(lista, "GridView2"), GridView)
+                    grade.FocusedRowHandle = Enumerable.Range(0, grade.DataRowCount).First(Function(i) grade.GetRowCellDisplayText(i, "Numero Relatorio") = numero)
+                    Tela.Clica(lista, "btnMenuOperacoesSeleciona")
+                Finally
+                    lista.Close()
+                End Try
+            End Sub, passos)
+    End Function
+
+    ''' <summary>Sets the screen's period and presses Filtrar.</summary>
+    Private Shared Sub Filtra(ByVal t As Form, ByVal inicio As Date, ByVal fim As Date)
+        CType(Tela.Membro(t, "txtDataInicio"), DevExpress.XtraEditors.DateEdit).DateTime = inicio
+        CType(Tela.Membro(t, "txtDataFim"), DevExpress.XtraEditors.DateEdit).DateTime = fim
+        CType(Tela.Membro(t, "btFiltrar"), Button).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Coluna(ByVal t As Form, ByVal grade As String, ByVal campo As String) As List(Of String)
+        Dim vista = CType(Tela.Membro(t, grade), GridView)
+        Return Enumerable.Range(0, vista.DataRowCount).Select(Function(i) vista.GetRowCellDisplayText(i, campo)).ToList()
+    End Function
+
+    ''' <summary>Answers the save dialog the export opens with <paramref name="arquivo"/>.</summary>
+    Private Shared Function SalvandoComo(ByVal arquivo As String) As Timer
+        Dim relogio As New Timer With {.Interval = 150}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.GetType().Name = "DialogForm").ToList()
+                                         Dim dialogo = Tela.Membro(f, "owner")
+                                         CType(GetType(FileDialog).GetField("fileNameComboBox", Tela.Flags).GetValue(dialogo), Control).Text = arquivo
+                                         CType(GetType(FileDialog).GetField("openSaveButton", Tela.Flags).GetValue(dialogo), Button).PerformClick()
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Return relogio
+    End Function
+
+    ' J-054-124 report 1, Venda de Produtos (Grupo, Subgrupo e Fornecedor): the seeded day's sales
+    ' by group, without their parts, and Exportar ▸ Excel writes them to the .xls chosen
+    <Fact>
+    Public Sub Relatorio1VendasPorGrupoEExportaExcel()
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Unidade], [Grupo], [SubGrupo], [Loja], [Data Caixa], [Composição]) VALUES (993201, 'TESTE I32 SUCO', 2, 5.5, 'UN', 'BEBIDAS', 'SUCOS', 1, '" & Dia & "', 0)")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Unidade], [Grupo], [SubGrupo], [Loja], [Data Caixa], [Composição]) VALUES (993201, 'TESTE I32 SUCO', 1, 5.5, 'UN', 'BEBIDAS', 'SUCOS', 1, '" & Dia & "', 0)")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Unidade], [Grupo], [SubGrupo], [Loja], [Data Caixa], [Composição]) VALUES (993202, 'TESTE I32 LARANJA', 3, 1, 'UN', 'INSUMOS', 'FRUTAS', 1, '" & Dia & "', 1)")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Unidade], [Grupo], [SubGrupo], [Loja], [Data Caixa], [Composição]) VALUES (993203, 'TESTE I32 BOLO', 1, 12, 'UN', 'DOCES', 'BOLOS', 1, '2026-11-04', 0)")
+        Dim arquivo = IO.Path.Combine(IO.Path.GetTempPath(), "i32-RelatoriosVendaProdutos.xls")
+        IO.File.Delete(arquivo)
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutosVendidos)("1",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Assert.Equal({"TESTE I32 SUCO"}, Coluna(t, "GridView2", "Nome Produto").Where(Function(n) n.StartsWith("TESTE I32")))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).First(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 SUCO")
+                Assert.Equal(3D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
+                Assert.Equal(16.5D, CDec(vista.GetRowCellValue(linha, "Valor")))
+                Assert.Equal("BEBIDAS", CStr(vista.GetRowCellValue(linha, "Grupo")))
+                Using dialogo = SalvandoComo(arquivo)
+                    Tela.Clica(t, "btnMenuExportaExcel")
+                End Using
+            End Sub)
+        Assert.Contains("Exportação concluída !", mensagens)
+        Dim planilha = IO.File.ReadAllText(arquivo)
+        Assert.Contains("TESTE I32 SUCO", planilha)
+        Assert.Contains("16.5", planilha)
+    End Sub
+
+End Class
