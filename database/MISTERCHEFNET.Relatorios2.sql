@@ -37,3 +37,24 @@ SET @Comando = @Comando + N' AND [Data Caixa] >= @Inicio AND [Data Caixa] <= @Fi
 SET @Comando = @Comando + N' GROUP BY [Código Produto], [Nome Produto], [Unidade]' + @Colunas + N' ORDER BY [Nome Produto]'
 EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
 GO
+CREATE PROCEDURE [Proc_Rel_77_VendaAliquotaEfetiva]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Lojas varchar(4000) = NULL,
+@Terminais varchar(4000) = NULL
+AS
+-- the sales (products, not their parts) of the till days of the period by store, till and ICMS rate:
+-- the effective rate is the product's rate less its base reduction (Estoque's PER_REDUCAO_BC_ICMS), as the SAT receipt
+-- computes it; @Lojas and @Terminais: the chosen stores and terminals, separated by commas (no terminals: all)
+SELECT P.[Loja] AS [LOJA], P.[Nº Caixa] AS [Nº CAIXA],
+ISNULL(P.[Imposto], 0) - ISNULL(P.[Imposto], 0) * ISNULL(E.[PER_REDUCAO_BC_ICMS], 0) / 100 AS [EFETIVA],
+ISNULL(P.[Imposto], 0) AS [PREVISTA], ISNULL(E.[PER_REDUCAO_BC_ICMS], 0) AS [REDUCAO],
+SUM(P.[Quantidade] * P.[Preço] * (100 - ISNULL(E.[PER_REDUCAO_BC_ICMS], 0)) / 100) AS [BASE_CALCULO_ICMS],
+SUM(P.[Quantidade] * P.[Preço] * (100 - ISNULL(E.[PER_REDUCAO_BC_ICMS], 0)) / 100 * ISNULL(P.[Imposto], 0) / 100) AS [IMPOSTO]
+FROM [Produto] P LEFT OUTER JOIN [Estoque] E ON E.[Código Produto] = P.[Código Produto] AND E.[Loja] = P.[Loja]
+WHERE ISNULL(P.[Composição], 0) = 0 AND P.[Data Caixa] >= @DataInicio AND P.[Data Caixa] <= @DataFim
+AND CHARINDEX(',' + CAST(P.[Loja] AS varchar(20)) + ',', ',' + @Lojas + ',') > 0
+AND (ISNULL(@Terminais, '') = '' OR CHARINDEX(',' + CAST(P.[Nº Terminal] AS varchar(20)) + ',', ',' + @Terminais + ',') > 0)
+GROUP BY P.[Loja], P.[Nº Caixa], P.[Imposto], E.[PER_REDUCAO_BC_ICMS]
+ORDER BY P.[Loja], P.[Nº Caixa], P.[Imposto]
+GO

@@ -24,6 +24,7 @@ Public Class RelatoriosTests
 
     Private Shared Sub Limpa()
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Nome Produto] LIKE 'TESTE I32%'")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -96,6 +97,28 @@ Public Class RelatoriosTests
         Dim planilha = IO.File.ReadAllText(arquivo)
         Assert.Contains("TESTE I32 SUCO", planilha)
         Assert.Contains("16.5", planilha)
+    End Sub
+
+    ' J-054-139 report 77, Venda por Alíquota Efetiva: a seeded sale of a product taxed at 18% with
+    ' a 40% base reduction shows by store and till at its effective rate, 10.8%, with its base and tax
+    <Fact>
+    Public Sub Relatorio77VendaPorAliquotaEfetiva()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Imposto], [PER_REDUCAO_BC_ICMS]) VALUES (993277, 1, 'TESTE I32 PRATO', 18, 40)")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Imposto], [Loja], [Nº Caixa], [Nº Terminal], [Data Caixa], [Composição]) VALUES (993277, 'TESTE I32 PRATO', 2, 50, 18, 1, 93, 32, '" & Dia & "', 0)")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Imposto], [Loja], [Nº Caixa], [Nº Terminal], [Data Caixa], [Composição]) VALUES (993277, 'TESTE I32 PRATO', 1, 50, 18, 2, 93, 32, '" & Dia & "', 0)")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioVendaAliquotaEfetiva)("77",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CInt(vista.GetRowCellValue(i, "Nº CAIXA")) = 93).ToList()
+                Assert.Single(linhas)
+                Assert.Equal(1, CInt(vista.GetRowCellValue(linhas(0), "LOJA")))
+                Assert.Equal(10.8D, Math.Round(CDec(vista.GetRowCellValue(linhas(0), "EFETIVA")), 2))
+                Assert.Equal(18D, CDec(vista.GetRowCellValue(linhas(0), "PREVISTA")))
+                Assert.Equal(60D, Math.Round(CDec(vista.GetRowCellValue(linhas(0), "BASE_CALCULO_ICMS")), 2))
+                Assert.Equal(10.8D, Math.Round(CDec(vista.GetRowCellValue(linhas(0), "IMPOSTO")), 2))
+            End Sub)
+        Assert.Empty(mensagens)
     End Sub
 
 End Class
