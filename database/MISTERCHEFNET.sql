@@ -5213,6 +5213,7 @@ CREATE TABLE [Produto] (
 [Operador Venda] varchar(100) NULL,
 [Data Movimento] datetime NULL,
 [GuidNfe] varchar(50) NULL,
+[CPF ou CNPJ Consumidor] varchar(20) NULL,
 [Hora] decimal(18,4) NULL,
 [CodigoAgenteTuristico] int NULL,
 [Pendura] bit NULL DEFAULT 0,

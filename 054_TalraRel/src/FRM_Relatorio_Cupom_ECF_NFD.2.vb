@@ -63,4 +63,16 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
 
     End Sub
 
+    ''' <summary>
+    ''' The kinds of document (NF-e, NFC-e, SAT) and the signed tabs rebuild the columns, as the other
+    ''' options do (chkDataCaixa_CheckedChanged).
+    ''' </summary>
+    Private Sub chkNFe_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+chkNFe.CheckedChanged, chkNFCe.CheckedChanged, chkSAT.CheckedChanged, chkAssinadas.CheckedChanged
+        Try
+            ConfiguraColuna()
+        Catch ex As Exception
+        End Try
+    End Sub
+
 End Class

@@ -336,7 +336,8 @@ Partial Public Class FRM_Relatorio_Produto_Por_Hora
     Private Sub chkLoja_CheckedChanged(sender As Object, e As EventArgs) Handles chkCaixa.CheckedChanged, chkData.CheckedChanged, _
                                                                                 chkGrupo.CheckedChanged, chkFornecedor.CheckedChanged, _
                                                                                 chkPeriodo.CheckedChanged, chkProduto.CheckedChanged, _
-                                                                                chkSubgrupo.CheckedChanged, chkInibirHoras.CheckedChanged
+                                                                                chkSubgrupo.CheckedChanged, chkInibirHoras.CheckedChanged, _
+                                                                                chkLoja.CheckedChanged, chkPorQuantidade.CheckedChanged, chkPorValor.CheckedChanged
         Try
 
             FrmColuna()

@@ -25,6 +25,7 @@ Public Class RelatoriosTests
     Private Shared Sub Limpa()
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Nome Produto] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Caixa] WHERE [Nº Caixa] = 93")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -117,6 +118,27 @@ Public Class RelatoriosTests
                 Assert.Equal(18D, CDec(vista.GetRowCellValue(linhas(0), "PREVISTA")))
                 Assert.Equal(60D, Math.Round(CDec(vista.GetRowCellValue(linhas(0), "BASE_CALCULO_ICMS")), 2))
                 Assert.Equal(10.8D, Math.Round(CDec(vista.GetRowCellValue(linhas(0), "IMPOSTO")), 2))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-139 report 65, Listagem de Cupons (ECF, PED, CNFM): the seeded day's receipts with their
+    ' COO, consumer's CPF and total; a cash drop of the same till is not a receipt
+    <Fact>
+    Public Sub Relatorio65ListaOsCuponsDoDia()
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Período], [COO], [Valor Total], [Sangria], [Repique]) VALUES (1, '" & Dia & "', 93, 93201, 'NOITE', 4321, 30, 0, 0)")
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Período], [COO], [Valor Total], [Sangria], [Repique]) VALUES (1, '" & Dia & "', 93, 93202, 'NOITE', NULL, -50, 1, 0)")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Nº Caixa], [Nº Cupom], [Período], [Data Caixa], [Composição], [CPF ou CNPJ Consumidor]) VALUES (993265, 'TESTE I32 CAFE', 3, 10, 1, 93, 93201, 'NOITE', '" & Dia & "', 0, '12345678909')")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Cupom_ECF_NFD)("65",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) {"93201", "93202"}.Contains(CStr(vista.GetRowCellValue(i, "Nº Cupom")))).ToList()
+                Assert.Single(linhas)
+                Assert.Equal("93201", CStr(vista.GetRowCellValue(linhas(0), "Nº Cupom")))
+                Assert.Equal("4321", CStr(vista.GetRowCellValue(linhas(0), "COO")))
+                Assert.Equal("12345678909", CStr(vista.GetRowCellValue(linhas(0), "CPF ou CNPJ")))
+                Assert.Equal(30D, CDec(vista.GetRowCellValue(linhas(0), "Valor Total")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
