@@ -26,6 +26,7 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Nome Produto] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Caixa] WHERE [Nº Caixa] = 93")
+        Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I32%'")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -45,10 +46,10 @@ Public Class RelatoriosTests
     End Function
 
     ''' <summary>Sets the screen's period and presses Filtrar.</summary>
-    Private Shared Sub Filtra(ByVal t As Form, ByVal inicio As Date, ByVal fim As Date)
+    Private Shared Sub Filtra(ByVal t As Form, ByVal inicio As Date, ByVal fim As Date, Optional ByVal botao As String = "btFiltrar")
         CType(Tela.Membro(t, "txtDataInicio"), DevExpress.XtraEditors.DateEdit).DateTime = inicio
         CType(Tela.Membro(t, "txtDataFim"), DevExpress.XtraEditors.DateEdit).DateTime = fim
-        CType(Tela.Membro(t, "btFiltrar"), Button).PerformClick()
+        CType(Tela.Membro(t, botao), Button).PerformClick()
         Application.DoEvents()
     End Sub
 
@@ -139,6 +140,29 @@ Public Class RelatoriosTests
                 Assert.Equal("4321", CStr(vista.GetRowCellValue(linhas(0), "COO")))
                 Assert.Equal("12345678909", CStr(vista.GetRowCellValue(linhas(0), "CPF ou CNPJ")))
                 Assert.Equal(30D, CDec(vista.GetRowCellValue(linhas(0), "Valor Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-124 report 66, Venda de Produtos por Hora: by quantity, each product's sales of the
+    ' seeded day fall in the columns of their hours, with the day's total
+    <Fact>
+    Public Sub Relatorio66VendasPorHora()
+        ' the subgroups listed (all marked) come from the register
+        Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Descrição], [Grupo], [Loja]) VALUES ('TESTE I32 SALGADOS', 'SUBGRUPO', 1)")
+        For Each venda In {"2, 12", "1, 12", "4, 20"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Subgrupo], [Quantidade], [Hora], [Preço], [Loja], [Data Venda], [Data Caixa], [Composição]) VALUES (993266, 'TESTE I32 PASTEL', 'TESTE I32 SALGADOS', " & venda & ", 7, 1, '" & Dia & "', '" & Dia & "', 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Produto_Por_Hora)("66",
+            Sub(t)
+                CType(Tela.Membro(t, "chkPorQuantidade"), RadioButton).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia), "btnFiltrar")
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 PASTEL")
+                Assert.Equal(3D, CDec(vista.GetRowCellValue(linha, "12")))
+                Assert.Equal(4D, CDec(vista.GetRowCellValue(linha, "20")))
+                Assert.Equal(0D, CDec(vista.GetRowCellValue(linha, "13")))
+                Assert.Equal(7D, CDec(vista.GetRowCellValue(linha, "Total")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
