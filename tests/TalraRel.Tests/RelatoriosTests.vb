@@ -27,6 +27,9 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Nome Produto] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Caixa] WHERE [Nº Caixa] = 93")
         Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Plano de Contas] WHERE [Nome Conta] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Fornecedores] WHERE [Nome Fornecedor] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Motivos Cancelamento] WHERE [Cancelamento] LIKE 'TESTE I32%'")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -165,6 +168,40 @@ Public Class RelatoriosTests
                 Assert.Equal(7D, CDec(vista.GetRowCellValue(linha, "Total")))
             End Sub)
         Assert.Empty(mensagens)
+    End Sub
+
+    ''' <summary>Opens a listing (no period) and presses its Filtrar where it has one.</summary>
+    Private Shared Function Listagem(Of T As Form)(ByVal numero As String, ByVal campo As String) As List(Of String)
+        Dim valores As New List(Of String)
+        Dim mensagens = AbreRelatorio(Of T)(numero,
+            Sub(f)
+                Dim botao = f.GetType().GetProperty("btFiltrar", Tela.Flags)
+                If botao IsNot Nothing Then CType(botao.GetValue(f), Button).PerformClick()
+                valores.AddRange(Coluna(f, "GridView1", campo))
+            End Sub)
+        Assert.Empty(mensagens)
+        Return valores
+    End Function
+
+    ' J-054-141 report 57, Listagem de Plano de Contas: the chart of accounts with its expected share
+    <Fact>
+    Public Sub Relatorio57ListaOPlanoDeContas()
+        Ambiente.Consulta("INSERT INTO [Plano de Contas] ([Número Plano], [Nome Conta], [Percentual Esperado], [Operador]) VALUES (2, 'TESTE I32 ALUGUEL', 12, 'ADMINISTRADOR')")
+        Assert.Contains("TESTE I32 ALUGUEL", Listagem(Of FRM_Listagem_Plano_Conta)("57", "Nome Conta"))
+    End Sub
+
+    ' J-054-141 report 58, Listagem de Fornecedores: the suppliers with their contacts
+    <Fact>
+    Public Sub Relatorio58ListaOsFornecedores()
+        Ambiente.Consulta("INSERT INTO [Fornecedores] ([Nome Fornecedor], [Contato], [Cidade]) VALUES ('TESTE I32 DISTRIBUIDORA', 'ANA', 'SALVADOR')")
+        Assert.Contains("TESTE I32 DISTRIBUIDORA", Listagem(Of FRM_Listagem_Fornecedor)("58", "Nome Fornecedor"))
+    End Sub
+
+    ' J-054-141 report 59, Listagem de Motivos de Cancelamento
+    <Fact>
+    Public Sub Relatorio59ListaOsMotivosDeCancelamento()
+        Ambiente.Consulta("INSERT INTO [Motivos Cancelamento] ([Cancelamento], [Operador]) VALUES ('TESTE I32 DESISTENCIA', 'ADMINISTRADOR')")
+        Assert.Contains("TESTE I32 DESISTENCIA", Listagem(Of FRM_Listagem_Motivo_Cancelamento)("59", "Cancelamento"))
     End Sub
 
 End Class
