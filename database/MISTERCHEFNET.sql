@@ -5274,6 +5274,7 @@ CREATE TABLE [Produto] (
 [Operador Venda] varchar(100) NULL,
 [Data Movimento] datetime NULL,
 [GuidNfe] varchar(50) NULL,
+[CPF ou CNPJ Consumidor] varchar(20) NULL,
 [Hora] decimal(18,4) NULL,
 [CodigoAgenteTuristico] int NULL,
 [Pendura] bit NULL DEFAULT 0,
@@ -12842,11 +12843,6 @@ CREATE PROCEDURE [Proc_Rel_12_ProdutoCMV]
 @SelecaoLojas varchar(255) = NULL
 AS
 SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data/Hora Venda] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
-GO
-CREATE PROCEDURE [Proc_Rel_1_VendasProdutos]
-@DataInicio varchar(255) = NULL
-AS
-SELECT * FROM [Movimentação]
 GO
 CREATE PROCEDURE [Proc_Rel_21_ContasAPagar]
 @Data1 datetime = NULL,
