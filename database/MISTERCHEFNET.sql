@@ -6918,11 +6918,23 @@ AS
 DELETE FROM [Clientes] WHERE [Codigo] = @Codigo AND [Loja] = @Loja AND [Deletado] = @Deletado AND [Operador] = @Operador
 GO
 CREATE PROCEDURE [Clientes_Destinatario_Carrega_Grade]
-@criterio_1 varchar(255) = NULL,
+@criterio_1 int = NULL,
 @BuscaRapida_2 varchar(255) = NULL,
 @Loja_3 int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Loja_3 IS NULL OR [Loja] = @Loja_3)
+-- @criterio_1: 0 name, 1 phone, 2 CPF, 3 CNPJ, 4 client code (065's CriterioPesquisaDestinatarioEnum)
+SELECT [Código Cliente] AS [Codigo], [Nome Cliente] AS [Nome], [CPF], [CNPJ], CAST(ISNULL([Tipo_Pessoa], 0) AS int) AS [TipoCliente],
+ISNULL([Inscricao_Estadual], [Inscrição Estadual]) AS [Inscricao_Estadual], [Loja], [DDD], [Telefone], [Endereço] AS [Logradouro], [Numero], [Complemento], [Bairro],
+ISNULL([UF], [Estado]) AS [UF], CAST(ISNULL([IBGE_Municipio], [IBGE Municipio]) AS int) AS [IBGE_Municipio], [Cidade] AS [Municipio], [e-mail] AS [Email], [CEP], CAST(0 AS int) AS [TipoDestinatario]
+FROM [Clientes]
+WHERE (@Loja_3 IS NULL OR @Loja_3 = 0 OR [Loja] = @Loja_3)
+AND (ISNULL(@BuscaRapida_2, '') = ''
+OR (@criterio_1 = 0 AND [Nome Cliente] LIKE '%' + @BuscaRapida_2 + '%')
+OR (@criterio_1 = 1 AND [Telefone] LIKE '%' + @BuscaRapida_2 + '%')
+OR (@criterio_1 = 2 AND [CPF] LIKE '%' + @BuscaRapida_2 + '%')
+OR (@criterio_1 = 3 AND [CNPJ] LIKE '%' + @BuscaRapida_2 + '%')
+OR (@criterio_1 = 4 AND CAST([Código Cliente] AS varchar(20)) = @BuscaRapida_2))
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Endereco_Consulta]
 @Código_Cliente int = NULL,
@@ -12242,7 +12254,7 @@ GO
 CREATE PROCEDURE [p_Obter_Loja_Por_ID]
 @LOJA int = NULL
 AS
-SELECT * FROM [Lojas] WHERE (@LOJA IS NULL OR [Loja] = @LOJA)
+SELECT * FROM [Lojas] WHERE (@LOJA IS NULL OR [Código Loja] = @LOJA)
 GO
 CREATE PROCEDURE [Pagamento_Seleciona_Cartoes_Credito]
 @Loja int = NULL,

@@ -1,0 +1,138 @@
+using System;
+using System.Collections.Generic;
+using System.Data.SqlClient;
+using System.IO;
+using System.Linq;
+using System.Windows.Forms;
+using EmissorEletronico.Common;
+using Xunit;
+
+namespace NFe.Tests
+{
+    /// <summary>
+    /// The NF-e screen's jobs on rows the tests seed: a client and a product of store 1, a note type
+    /// (Tipo Nota) with its CFOP settings, and store 1's NF-e data (series, regime, current number,
+    /// certificate), put back after each test.
+    /// </summary>
+    public class EmissaoTests : IDisposable
+    {
+        const int Cliente = 93001, Produto = 93001, TipoNota = 9301;
+        readonly object[] lojaAntes;
+
+        public EmissaoTests()
+        {
+            Ambiente.Prepara();
+            lojaAntes = Linha("SELECT [CNPJ], [Inscrição Estadual], [InscricaoMunicipal], [CNAE], [Razão Social], [IBGE Cidade], [IBGE Estado], [CRT], [SERIE], [Num_NFe_Atual], [NOMECERTIFICADO], [Endereço], [Número], [Bairro], [Cidade], [CEP] FROM [Lojas] WHERE [Código Loja] = 1");
+            Limpar();
+            Ambiente.Consulta(
+                "INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [CNPJ], [Tipo_Pessoa], [Inscricao_Estadual], [Endereço], [Numero], [Bairro], [Cidade], [UF], [IBGE_Municipio], [CEP], [DDD], [Telefone]) " +
+                $"VALUES ({Cliente}, 1, 'MERCEARIA NFE TESTE', '11444777000161', 1, '110042490114', 'RUA DAS NOTAS', 15, 'CENTRO', 'SAO PAULO', 'SP', 3550308, '01001000', '11', '33334444'); " +
+                "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Grupo], [Subgrupo], [Unidade], [Preço Venda], [Preço Compra], [COD_NCM], [CFOP_Venda], [Imposto], [CST_PIS], [CST_COFINS], [PIS], [COFINS], [PIS_Tipo_Calculo], [COFINS_TIPO_CALCULO], [TIPO_ITEM]) " +
+                $"VALUES ({Produto}, 1, 'SUCO DE UVA 1L', 'BEBIDAS', 'SUCOS', 'UN', 12.5, 6, 22029900, '5102', 18, '01', '01', 1.65, 7.6, 'PERCENTUAL', 'PERCENTUAL', '00'); " +
+                $"INSERT INTO [TipoNota] ([Codigo], [Saida], [Descricao]) VALUES ({TipoNota}, 1, 'VENDA NFE TESTE'); " +
+                "INSERT INTO [TIPONF_CFOP] ([ID_TIPO_NOTA], [NATUREZA_OPERACAO], [COD_CFOP_TRIB], [COD_CFOP_SUBS], [COD_CFOP_SERV], [TipoDoc], [FinalidadeNFe], [MovimentaEstoque], [RealizaRecebimento], [Tributado], [TributadoPISCOFINS], [COD_CST]) " +
+                $"VALUES ({TipoNota}, 'VENDA DE MERCADORIA', '5102', '5405', '5933', 1, 1, 0, 0, 1, 1, 0); " +
+                "UPDATE [Lojas] SET [CNPJ] = '11222333000181', [Inscrição Estadual] = '110042490114', [InscricaoMunicipal] = '1234', [CNAE] = '5611201', [Razão Social] = 'LOJA 1 LTDA', " +
+                "[IBGE Cidade] = 3550308, [IBGE Estado] = 35, [CRT] = '3', [SERIE] = '1', [Num_NFe_Atual] = '41', [Endereço] = 'RUA DA LOJA', [Número] = 100, [Bairro] = 'CENTRO', [Cidade] = 'SAO PAULO', [CEP] = '01002000' WHERE [Código Loja] = 1");
+        }
+
+        public void Dispose()
+        {
+            Limpar();
+            using (var cn = Conexao())
+            {
+                var cmd = new SqlCommand("UPDATE [Lojas] SET [CNPJ] = @p0, [Inscrição Estadual] = @p1, [InscricaoMunicipal] = @p2, [CNAE] = @p3, [Razão Social] = @p4, [IBGE Cidade] = @p5, [IBGE Estado] = @p6, [CRT] = @p7, [SERIE] = @p8, [Num_NFe_Atual] = @p9, [NOMECERTIFICADO] = @p10, [Endereço] = @p11, [Número] = @p12, [Bairro] = @p13, [Cidade] = @p14, [CEP] = @p15 WHERE [Código Loja] = 1", cn);
+                for (int i = 0; i < lojaAntes.Length; i++) cmd.Parameters.AddWithValue("@p" + i, lojaAntes[i]);
+                cmd.ExecuteNonQuery();
+            }
+        }
+
+        static void Limpar()
+        {
+            Ambiente.Consulta($"DELETE FROM [Clientes] WHERE [Código Cliente] = {Cliente}; DELETE FROM [Estoque] WHERE [Código Produto] = {Produto}; " +
+                $"DELETE FROM [TipoNota] WHERE [Codigo] = {TipoNota}; DELETE FROM [TIPONF_CFOP] WHERE [ID_TIPO_NOTA] = {TipoNota}; DELETE FROM [NFe Itens] WHERE [Produto_CodigoProduto] = {Produto}");
+        }
+
+        static SqlConnection Conexao()
+        {
+            var cn = new SqlConnection("data source=localhost;database=MISTERCHEFNET; UID=sa; pwd=segredo;Pooling = false");
+            cn.Open();
+            return cn;
+        }
+
+        static object[] Linha(string sql)
+        {
+            using (var cn = Conexao())
+            using (var dr = new SqlCommand(sql, cn).ExecuteReader())
+            {
+                dr.Read();
+                var valores = new object[dr.FieldCount];
+                dr.GetValues(valores);
+                return valores;
+            }
+        }
+
+        // J-065-3: the recipient is picked from the clients found by name (Clientes_Destinatario_Carrega_Grade).
+        [Fact]
+        public void SelecionarDestinatario()
+        {
+            var form = new frmConsultaSelecaoDestinatario(NFe.Enum.CriterioPesquisaDestinatarioEnum.Nome, "MERCEARIA NFE");
+            var mensagens = Ambiente.Mostrar(form, () => Ambiente.Campo<DevExpress.XtraBars.BarButtonItem>(form, "btnMenuSelecionar").PerformClick());
+            Assert.True(form.ClienteSelecionado != null, string.Join("; ", mensagens));
+            Assert.Equal(Cliente, form.ClienteSelecionado.Codigo);
+            Assert.Equal("11444777000161", form.ClienteSelecionado.Cnpj);
+            Assert.Equal(3550308, form.ClienteSelecionado.Endereco.MunicipioNumeroIBGE);
+        }
+
+        // J-065-2 (with J-065-4): a note of the seeded type for the seeded client and product,
+        // issued from the screen: its items are saved, its XML signed in the outgoing folder, and
+        // the store's number advanced.
+        [Fact]
+        public void EmitirNFe()
+        {
+            var certificado = Ambiente.CertificadoNoRepositorio();
+            object assinarAntes = Linha("SELECT [AssinarXMLNFe] FROM [NFe]")[0];
+            Ambiente.Consulta("UPDATE [NFe] SET [AssinarXMLNFe] = 1; UPDATE [Lojas] SET [NOMECERTIFICADO] = '" + certificado.SubjectName.Name + "' WHERE [Código Loja] = 1");
+            NFe.Util.SessionMisterChef.CodigoLojaSelecionada = 1;
+            NFe.Util.SessionMisterChef.CarregarConfiguracaoEmissaoNFe();
+            foreach (var antigo in Directory.Exists("C:/Ms/Sellerionet/NF-e/Enviar") ? Directory.GetFiles("C:/Ms/Sellerionet/NF-e/Enviar") : new string[0]) File.Delete(antigo);
+            try { Emitir(); }
+            finally
+            {
+                Ambiente.RemoverDoRepositorio(certificado);
+                using (var cn = Conexao())
+                {
+                    var cmd = new SqlCommand("UPDATE [NFe] SET [AssinarXMLNFe] = @assinar", cn);
+                    cmd.Parameters.AddWithValue("@assinar", assinarAntes);
+                    cmd.ExecuteNonQuery();
+                }
+            }
+        }
+
+        void Emitir()
+        {
+            var form = new frmNF();
+            var mensagens = Ambiente.Mostrar(form, () =>
+            {
+                var tipos = Ambiente.Campo<ComboBox>(form, "cboTipoNota");
+                tipos.SelectedIndex = ((System.Collections.IEnumerable)tipos.DataSource).Cast<object>().ToList().FindIndex(t => (int)t.GetType().GetProperty("Codigo").GetValue(t) == TipoNota);
+                Ambiente.Campo<DevExpress.XtraEditors.SimpleButton>(Ambiente.Campo<object>(form, "ucDestinatarioRemetente1"), "btnCliente").PerformClick();
+                Ambiente.Campo<DevExpress.XtraEditors.SimpleButton>(Ambiente.Campo<object>(form, "ucProdutosServicos1"), "btnIncluir").PerformClick();
+                Ambiente.Campo<DevExpress.XtraBars.BarButtonItem>(form, "btnMenuEmitirNFe").PerformClick();
+            },
+            destinatario => Ambiente.Campo<DevExpress.XtraBars.BarButtonItem>(destinatario, "btnMenuSelecionar").PerformClick(),
+            produto =>
+            {
+                produto.GetType().GetMethod("pesquisarProduto", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(produto, new object[] { Produto.ToString() });
+                Ambiente.Campo<DevExpress.XtraEditors.TextEdit>(produto, "txtQuantidade").Text = "2";
+                Ambiente.Campo<DevExpress.XtraBars.BarButtonItem>(produto, "btnMenuGravar").PerformClick();
+            });
+            Assert.True(mensagens.Any(m => m.Contains("sucesso")), string.Join("; ", mensagens));
+            Assert.Equal("42", Linha("SELECT [Num_NFe_Atual] FROM [Lojas] WHERE [Código Loja] = 1")[0].ToString());
+            Assert.Equal(2m, Convert.ToDecimal(Linha($"SELECT [Quantidade] FROM [NFe Itens] WHERE [Produto_CodigoProduto] = {Produto}")[0]));
+            string xml = File.ReadAllText(Directory.GetFiles("C:/Ms/Sellerionet/NF-e/Enviar").Single());
+            Assert.Contains("SUCO DE UVA 1L", xml);
+            Assert.Contains("<Signature", xml);
+        }
+    }
+}
