@@ -91,6 +91,15 @@ namespace RenroNex.Extensions
         }
 
         /// <summary>
+        /// 8 digits become 01310-100; text that does not fit the mask is returned as it came.
+        /// </summary>
+        public static string StringToCEP(this string str)
+        {
+            var mask = new MaskedTextProvider("00000-000");
+            return mask.Set(str) ? mask.ToString() : str;
+        }
+
+        /// <summary>
         /// Tira os pontos, traços e barras de CPF, CNPJ, IE, CEP ou telefone.
         /// </summary>
         public static string RemoverSeparadoresDocumento(this string value)
@@ -152,6 +161,14 @@ namespace RenroNex.Extensions
             var campo = value.GetType().GetField(value.ToString());
             var atributos = (DescriptionAttribute[])campo.GetCustomAttributes(typeof(DescriptionAttribute), false);
             return atributos.Length > 0 ? atributos[0].Description : value.ToString();
+        }
+
+        /// <summary>
+        /// The member of T named (or numbered) by the text, as a procedure returns a status.
+        /// </summary>
+        public static T ToEnum<T>(this string value) where T : struct
+        {
+            return (T)System.Enum.Parse(typeof(T), value, true);
         }
 
         /// <summary>

@@ -59,6 +59,25 @@ namespace PedidosOnline.Business
         }
 
         /// <summary>
+        /// With Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior, each part of a split item is charged
+        /// at the dearest part's price: the difference goes in AcrescimoDiferencaFracionada.
+        /// </summary>
+        protected T AlterarPrecoMaior(T pedido)
+        {
+            if (!Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior || pedido.Itens == null)
+                return pedido;
+
+            foreach (T2 item in pedido.Itens.Where(a => a.TipoItem == TipoItemEnum.Fracionado && a.ItensFracao != null && a.ItensFracao.Count > 0))
+            {
+                decimal maiorPreco = item.ItensFracao.Max(a => a.Produto.PrecoVenda);
+                foreach (T2 itemFracao in item.ItensFracao)
+                    itemFracao.AcrescimoDiferencaFracionada = (maiorPreco - itemFracao.Produto.PrecoVenda) * itemFracao.Quantidade;
+            }
+
+            return pedido;
+        }
+
+        /// <summary>
         /// Returns the value of all add-ons under an item, going down through split parts and
         /// nested add-ons. The item's own ValorTotal is not counted. Example: a pizza with add-ons
         /// of 3.00 and 2.00, where the 3.00 add-on has its own 1.00 add-on, gives 6.00.
@@ -146,13 +165,13 @@ namespace PedidosOnline.Business
             List<String> retorno = new List<string>();
             // && binds tighter than ||, so a missing Produto is an error only for plain products.
             // Split items may have no Produto.
-            if (item == null || item.TipoItem == TipoItemEnum.Produto && item.Produto == null)
+            if (item == null || item.TipoItem == TipoItemEnum.Normal && item.Produto == null)
             {
                 retorno.Add(ResourceErros.MSG_ERRO_19);
             }
             else
             {
-                if (item.TipoItem == TipoItemEnum.Produto)
+                if (item.TipoItem == TipoItemEnum.Normal)
                 {
                     // The catalog product may be null. The call below reports that, and later
                     // checks guard against it.
@@ -233,7 +252,7 @@ namespace PedidosOnline.Business
                                 retorno.Add(ResourceErros.MSG_ERRO_36);
                             }
 
-                            if (itemFracao.TipoItem != TipoItemEnum.Produto)
+                            if (itemFracao.TipoItem != TipoItemEnum.Normal)
                             {
                                 retorno.Add(ResourceErros.MSG_ERRO_44);
                             }
@@ -279,7 +298,7 @@ namespace PedidosOnline.Business
                     List<String> adicionaisProduto = this.m_CadastroDataService.ObterAdicionaisProduto(item.Produto.Codigo);
                     foreach (T2 itemAdicional in item.ItensAdicionais)
                     {
-                        if (itemAdicional.TipoItem != TipoItemEnum.Produto)
+                        if (itemAdicional.TipoItem != TipoItemEnum.Normal)
                         {
                             retorno.Add(ResourceErros.MSG_ERRO_45);
                         }

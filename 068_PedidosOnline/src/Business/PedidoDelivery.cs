@@ -74,7 +74,7 @@ namespace PedidosOnline.Business
                     DateTime previsaoEntrega = this.CalcularPrevisaoEntrega();
                     // If anything throws before this point, numeroPedido stays 0 and that value is
                     // passed to CancelarLancamento.
-                    numeroPedido = this.m_PedidoDataService.ObterNumeroCupomMisterchef();
+                    numeroPedido = this.m_PedidoDataService.ObterNumeroCupomSellerio();
                     DescontoDTO descontoPedido = null;
                     if (pedido.Desconto > 0)
                     {
@@ -197,7 +197,7 @@ namespace PedidosOnline.Business
                 {
                     erros.Add(ResourceErros.MSG_ERRO_06);
                 }
-                else if (this.m_PedidoDataService.ConsultarStatusPedidoPorCodigoExterno(codigoIntegracao, pedido.CodigoExternoPedido) != StatusPedidoDeliveryTO.Inexistente)
+                else if (this.m_PedidoDataService.ConsultarStatusPedidoPorCodigoExterno(codigoIntegracao, pedido.CodigoExternoPedido) != StatusPedidoDeliveryEnum.NaoEncontrado)
                 {
                     erros.Add(ResourceErros.MSG_ERRO_07);
                 }

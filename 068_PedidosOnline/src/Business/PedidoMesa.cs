@@ -1,6 +1,5 @@
 using ClassesMisterChefNet;
 using ClassesMisterChefNet.Configuracoes;
-using ClassesMisterChefNet.Impressao;
 using RenroNex.Extensions;
 using PedidosOnline.Common;
 using PedidosOnline.Data;
@@ -76,7 +75,7 @@ namespace PedidosOnline.Business
                     // it the items stay posted but EncerrarPedido is never called.
                     if (m_ComCLS.ComPrint)
                     {
-                        if (!m_ComCLS.ValidaImpressoBoqueta(Config.ConexaoDados, pedido.NumeroMesa.ToString(), Config.TerminalNumero, "Rot: Bqt", m_ComCLS.FrmVenda, "C:\\ms\\misterchefnet\\misterchefnet.ini", false))
+                        if (!m_ComCLS.ValidaImpressoBoqueta(Config.ConexaoDados, pedido.NumeroMesa.ToString(), Config.TerminalNumero, "Rot: Bqt", m_ComCLS.FrmVenda, "C:\\ms\\misterchefnet\\misterchefnet.ini", false, "", null))
                             throw new Exception(ResourceErros.MSG_ERRO_53);
 
                         // Mudar estado da mesa para aguardo

@@ -7,7 +7,7 @@ using System.Data.SqlClient;
 using PedidosOnline.Extensions;
 using RenroNex.Extensions;
 using System.Data;
-using ClassesSelleRioNet;
+using ClassesMisterChefNet;
 
 namespace PedidosOnline.Data
 {

@@ -8,10 +8,9 @@ using PedidosOnline.Extensions;
 
 using RenroNex.Extensions;
 using PedidosOnline.Enum;
-using ClassesSelleRioNet.Configuracoes;
+using ClassesMisterChefNet.Configuracoes;
 using System.Globalization;
-using PedidosOnline.Logica.Monitor;
-using ClassesSelleRioNet;
+using ClassesMisterChefNet;
 
 namespace PedidosOnline.Data
 {
@@ -567,7 +566,7 @@ namespace PedidosOnline.Data
                 command.Parameters.AdicionarParametro("@MesaOriginal_41", itemLancamento.NumeroMesa);
                 command.Parameters.AdicionarParametro("@Numero_Sequencia_42", itemLancamento.NumeroSequenciaMovimentacao);
                 command.Parameters.AdicionarParametro("@Gerado", false);
-                command.Parameters.AdicionarParametro("@Loja_Cliente_44", ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja);
+                command.Parameters.AdicionarParametro("@Loja_Cliente_44", ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja);
                 command.Parameters.AdicionarParametro("@ECF_45", false);
                 command.Parameters.AdicionarParametro("@Impresso_Pendente_46", false);
                 // This throws FormatException if the configured date is not in the dd/MM/yyyy

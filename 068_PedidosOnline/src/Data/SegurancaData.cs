@@ -1,6 +1,6 @@
 using System.Data;
 using System.Data.SqlClient;
-using ClassesSelleRioNet;
+using ClassesMisterChefNet;
 using RenroNex.Extensions;
 using PedidosOnline.Common;
 using PedidosOnline.Extensions;
