@@ -73,7 +73,7 @@ namespace GardaNex
             // ExceptionObject need not be an Exception; other thrown objects are not logged.
             if (exception != null)
             {
-                m_claErro.GravaLogErro(exception.GetInception(), executavelChamou: "");
+                m_claErro.GravaLogErro(exception.GetInception(), TextoAdicional: "");
             }
         }
 
@@ -82,7 +82,7 @@ namespace GardaNex
             var exception = e.Exception;
             if (exception != null)
             {
-                m_claErro.GravaLogErro(exception.GetInception(), executavelChamou: "");
+                m_claErro.GravaLogErro(exception.GetInception(), TextoAdicional: "");
             }
         }
     }
