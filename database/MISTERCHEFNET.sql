@@ -7130,7 +7130,7 @@ CREATE PROCEDURE [Clientes_Seleciona_PedidosOnline]
 @Telefone varchar(255) = NULL,
 @CodigoLoja int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@CodigoLoja IS NULL OR [Código Loja] = @CodigoLoja)
+SELECT TOP 1 [Código] FROM [Clientes] WHERE (@CodigoLoja IS NULL OR [Loja] = @CodigoLoja) AND ((ISNULL(@CPF, '') <> '' AND REPLACE(REPLACE([CPF], '.', ''), '-', '') = @CPF) OR (ISNULL(@CNPJ, '') <> '' AND REPLACE(REPLACE(REPLACE([CGC], '.', ''), '-', ''), '/', '') = @CNPJ) OR (ISNULL(@CPF, '') = '' AND ISNULL(@CNPJ, '') = '' AND [Telefone] = @Telefone)) ORDER BY [Código] DESC
 GO
 CREATE PROCEDURE [Clientes_Seleciona_Registro]
 @CodigoCliente int = NULL,
@@ -9355,9 +9355,9 @@ UPDATE [ECFs] SET [SERIE ECF] = @SERIE_ECF, [modelo ecf] = @modelo_ecf, [marca e
 GO
 CREATE PROCEDURE [Entrega_Consulta_Status_PedidoOnline]
 @CodigoIntegracao int = NULL,
-@CodigoExterno int = NULL
+@CodigoExterno varchar(100) = NULL
 AS
-SELECT * FROM [pedido] WHERE (@CodigoIntegracao IS NULL OR [CodigoIntegracao] = @CodigoIntegracao) AND (@CodigoExterno IS NULL OR [CodigoExterno] = @CodigoExterno)
+SELECT CASE WHEN EXISTS (SELECT 1 FROM [PedidosOnline] WHERE [CodigoIntegracao] = @CodigoIntegracao AND [CodigoExterno] = @CodigoExterno) THEN 1 ELSE 0 END
 GO
 CREATE PROCEDURE [Entrega_Pagamento_Delete]
 @Nº_Pedido int = NULL
@@ -9939,26 +9939,26 @@ AS
 DELETE FROM [Fechamento de Caixa]
 GO
 CREATE PROCEDURE [Fechamento_Conta_Mesa_Cartao]
-@Nº_Cupom int = NULL,
-@Mesa int = NULL,
-@Operador varchar(255) = NULL,
-@Período varchar(255) = NULL,
-@Nº_Pessoas int = NULL,
-@Valor_Desconto decimal(18,4) = NULL,
-@Sem_Serviço bit = NULL,
+@Nº_Cupom_1 int = NULL,
+@Mesa_2 int = NULL,
+@Operador_3 varchar(255) = NULL,
+@Período_4 varchar(255) = NULL,
+@Nº_Pessoas_6 int = NULL,
+@Valor_Desconto_7 decimal(18,4) = NULL,
+@Sem_Serviço_8 bit = NULL,
 @Imprimir bit = NULL,
-@Numero_Sequencia int = NULL,
-@Operador_Desconto varchar(255) = NULL,
-@Motivo_Desconto varchar(255) = NULL,
-@Código_Cliente int = NULL,
-@Loja_Cliente int = NULL,
-@Nº_Cupom_Central int = NULL,
-@Validador_Desconto varchar(255) = NULL,
+@Numero_Sequencia_9 int = NULL,
+@Operador_Desconto_10 varchar(255) = NULL,
+@Motivo_Desconto_11 varchar(255) = NULL,
+@Cliente_Desconto_12 int = NULL,
+@Loja_Cliente_13 int = NULL,
+@Nº_Cupom_Central_14 int = NULL,
+@Validador_Desconto_15 varchar(255) = NULL,
 @Valor_Desconto_Combo decimal(18,4) = NULL,
 @Valor_Taxa_Entrega decimal(18,4) = NULL,
 @Valor_Desconto_Fidelidade decimal(18,4) = NULL
 AS
-INSERT INTO [Contas Fechadas] ([Nº Cupom], [Mesa], [Operador], [Período], [Nº Pessoas], [Valor Desconto], [Sem Serviço], [Numero Sequencia], [Operador Desconto], [Motivo Desconto], [Código Cliente], [Loja Cliente], [Nº Cupom Central], [Validador Desconto], [ValorDescontoCombo], [Taxa Entrega], [ValorDescontoFidelidade], [Data/Hora Fechamento]) VALUES (@Nº_Cupom, @Mesa, @Operador, @Período, @Nº_Pessoas, @Valor_Desconto, @Sem_Serviço, @Numero_Sequencia, @Operador_Desconto, @Motivo_Desconto, @Código_Cliente, @Loja_Cliente, @Nº_Cupom_Central, @Validador_Desconto, @Valor_Desconto_Combo, @Valor_Taxa_Entrega, @Valor_Desconto_Fidelidade, GETDATE())
+INSERT INTO [Contas Fechadas] ([Nº Cupom], [Mesa], [Operador], [Período], [Nº Pessoas], [Valor Desconto], [Sem Serviço], [Numero Sequencia], [Operador Desconto], [Motivo Desconto], [Código Cliente], [Loja Cliente], [Nº Cupom Central], [Validador Desconto], [ValorDescontoCombo], [Taxa Entrega], [ValorDescontoFidelidade], [Data/Hora Fechamento]) VALUES (@Nº_Cupom_1, @Mesa_2, @Operador_3, @Período_4, @Nº_Pessoas_6, @Valor_Desconto_7, @Sem_Serviço_8, @Numero_Sequencia_9, @Operador_Desconto_10, @Motivo_Desconto_11, @Cliente_Desconto_12, @Loja_Cliente_13, @Nº_Cupom_Central_14, @Validador_Desconto_15, @Valor_Desconto_Combo, @Valor_Taxa_Entrega, @Valor_Desconto_Fidelidade, GETDATE())
 GO
 CREATE PROCEDURE [Fechamento_Conta_Mudar_Operador]
 @Mesa int = NULL,
@@ -14072,12 +14072,12 @@ AS
 INSERT INTO [Transferencia Mesa ECF] ([Quantidade], [Preço], [Loja], [Nº Caixa]) VALUES (@Quantidade, @Preço, @Loja, @Nº_Caixa)
 GO
 CREATE PROCEDURE [Muda_Situacao_Mesa]
-@Situacao varchar(50) = NULL,
-@Mesa int = NULL,
-@COO varchar(50) = NULL,
-@SerieECF varchar(100) = NULL
+@Situacao_1 varchar(50) = NULL,
+@Mesa_2 int = NULL,
+@CooConferenciaConta_3 varchar(50) = NULL,
+@NumeroSerieECFConferenciaConta_4 varchar(100) = NULL
 AS
-UPDATE [Movimentação] SET [Situação] = @Situacao WHERE [Mesa] = @Mesa
+UPDATE [Movimentação] SET [Situação] = @Situacao_1 WHERE [Mesa] = @Mesa_2
 GO
 CREATE PROCEDURE [Seleciona_Sequencia_Mesa]
 @Mesa int = NULL

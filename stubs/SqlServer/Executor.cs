@@ -427,6 +427,8 @@ class Executor : IDisposable
             if (t == typeof(byte[]) || t == typeof(Guid)) return v;
             if (t == typeof(TimeSpan)) return v is TimeSpan ? v : TimeSpan.Parse(v.ToString());
             if (t == typeof(DateTime) && v is string ds) return DateTime.Parse(ds, System.Globalization.CultureInfo.InvariantCulture);
+            // as SQL Server: an empty (or blank) string converts to the integer 0
+            if ((t == typeof(int) || t == typeof(long) || t == typeof(short) || t == typeof(byte)) && v is string vazio && vazio.Trim() == "") v = 0;
             if ((t == typeof(int) || t == typeof(long) || t == typeof(short) || t == typeof(byte)) && v is not string) v = Math.Truncate(Convert.ToDecimal(v));
             return Convert.ChangeType(v, t, System.Globalization.CultureInfo.InvariantCulture);
         }
