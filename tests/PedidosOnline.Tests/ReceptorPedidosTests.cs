@@ -85,5 +85,51 @@ namespace PedidosOnline.Tests
                 Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Telefone] = @p0", telefone);
             }
         }
+
+        // J-062-2 with J-068-5: the hub asks the store's status; it answers Online
+        [Fact]
+        public void ConsultarStatusLoja_RespondeOnline()
+        {
+            Ambiente.Prepara("[PedidoOnline]", "URLServidor=" + Url);
+            using (Servidor.Iniciar(Url))
+            {
+                var servico = Activator.CreateInstance(Assembly.Load("GardaNex").GetType("GardaNex.MisterchefPedidosOnline"), true);
+                Chama(servico, "configuracaoInicialMisterchef");
+                Config.Licenca_PedidoOnline = true;
+                Config.ConfigLicenca = "PEDONL0001";
+                Config.CaixaNumero = "1";
+                Assert.NotNull(Chama(servico, "configurarSignalR"));
+
+                var requestID = Guid.NewGuid();
+                Servidor.Enviar("ConsultarStatusLoja", requestID, 1).Wait();
+
+                Callback callback;
+                Assert.True(Servidor.Callbacks.TryTake(out callback, 60000));
+                Assert.Equal("LojaService.svc/StatusEstabelecimentoCompleted", callback.Servico);
+                var input = (JObject)JObject.Parse(callback.Json)["input"];
+                Assert.Equal(requestID, (Guid)input["RequestID"]);
+                Assert.True((bool)input["Resultado"]["Online"], callback.Json);
+            }
+        }
+
+        // J-062-2: without Licenca_PedidoOnline (no licence record here) the service stops before it connects
+        [Fact]
+        public void Inicio_SemLicencaNaoConecta()
+        {
+            Ambiente.Prepara("[PedidoOnline]", "URLServidor=" + Url);
+            using (Servidor.Iniciar(Url))
+            {
+                Servidor.Conectados.Clear();
+                Config.Licenca_PedidoOnline = true;
+                var servico = Activator.CreateInstance(Assembly.Load("GardaNex").GetType("GardaNex.MisterchefPedidosOnline"), true);
+                servico.GetType().GetMethod("OnStart", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(servico, new object[] { new string[0] });
+                var limite = DateTime.Now.AddSeconds(10);
+                while (Config.Licenca_PedidoOnline && DateTime.Now < limite)
+                    System.Threading.Thread.Sleep(100);
+                System.Threading.Thread.Sleep(1000);
+                Assert.False(Config.Licenca_PedidoOnline);
+                Assert.Empty(Servidor.Conectados);
+            }
+        }
     }
 }
