@@ -431,8 +431,6 @@ class Executor : IDisposable
             // decimal and numeric refuse it there too
             if (v is string vazio && vazio.Trim() == "" && (t != typeof(decimal) || Regex.IsMatch(tipo, @"^\s*(small)?money\b", RegexOptions.IgnoreCase))) v = 0;
             if ((t == typeof(int) || t == typeof(long) || t == typeof(short) || t == typeof(byte)) && v is not string) v = Math.Truncate(Convert.ToDecimal(v));
-            // a blank string is 0 as an integer, as SQL Server converts it (CONVERT(int, '') = 0)
-            if ((t == typeof(int) || t == typeof(long) || t == typeof(short) || t == typeof(byte)) && v is string b0 && b0.Trim() == "") v = 0;
             return Convert.ChangeType(v, t, System.Globalization.CultureInfo.InvariantCulture);
         }
         catch (Exception x) when (x is FormatException or InvalidCastException or OverflowException)
