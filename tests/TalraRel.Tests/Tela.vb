@@ -45,6 +45,7 @@ Public Module Tela
                                     ' a screen that hangs fails its test instead of the run
                                     If Date.Now > limite Then
                                         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                            mensagens.Add("aberta após 60 s: " & f.GetType().Name & " " & f.Text)
                                             f.Close()
                                         Next
                                     End If
@@ -74,6 +75,7 @@ Public Module Tela
         End Try
         If falha IsNot Nothing Then Throw New Exception(falha.Message & " (mensagens: " & String.Join(" / ", mensagens) & ")", falha)
         Assert.True(conduzida, GetType(T).Name & " did not open")
+        Assert.False(mensagens.Any(Function(m) m.StartsWith("aberta após 60 s")), String.Join(" / ", mensagens))
         Return mensagens
     End Function
 
