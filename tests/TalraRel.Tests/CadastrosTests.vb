@@ -15,6 +15,7 @@ Public Class CadastrosTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Limpa()
+        Tela.Fim()
     End Sub
 
     Private Shared Sub Limpa()

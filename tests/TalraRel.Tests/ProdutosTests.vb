@@ -17,6 +17,7 @@ Public Class ProdutosTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Limpa()
+        Tela.Fim()
     End Sub
 
     Private Shared Sub Limpa()

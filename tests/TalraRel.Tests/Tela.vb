@@ -28,10 +28,16 @@ Public Module Tela
 
     Private Declare Function symlink Lib "libc" (ByVal alvo As String, ByVal link As String) As Integer
 
+    ''' <summary>Leaves the licence flag as the other tests expect it.</summary>
+    Public Sub Fim()
+        Licenca_Office = False
+    End Sub
+
     Public Function Abre(Of T As Form)(ByVal abrir As Action, ByVal passos As Action(Of T)) As List(Of String)
         Dim mensagens As New List(Of String)
         Dim conduzida As Boolean = False
         Dim falha As Exception = Nothing
+        Dim aberta As Form = Nothing
         Dim limite = Date.Now.AddSeconds(60)
         Dim caixas As New Timer With {.Interval = 150}
         AddHandler caixas.Tick, Sub()
@@ -56,12 +62,16 @@ Public Module Tela
                                      Dim tela = Application.OpenForms.OfType(Of T)().FirstOrDefault()
                                      If tela Is Nothing OrElse Not tela.Visible Then Return
                                      conduzida = True
+                                     aberta = tela
                                      relogio.Stop()
                                      Try
                                          passos(tela)
                                      Catch ex As Exception
                                          falha = ex
                                      Finally
+                                         ' an insert left open is cancelled first, as the screens refuse to close during one
+                                         Dim cancela = TryCast(If(tela.GetType().GetProperty("btnMenuCancelar", Flags), Nothing)?.GetValue(tela), DevExpress.XtraBars.BarItem)
+                                         If cancela IsNot Nothing AndAlso cancela.Enabled Then cancela.PerformClick()
                                          tela.Close()
                                      End Try
                                  End Sub
@@ -72,6 +82,9 @@ Public Module Tela
         Finally
             relogio.Dispose()
             caixas.Dispose()
+            ' the openers leave the modal screen undisposed; it is disposed here, on this thread,
+            ' and not by Mono's finalizer thread
+            If aberta IsNot Nothing Then aberta.Dispose()
         End Try
         If falha IsNot Nothing Then Throw New Exception(falha.Message & " (mensagens: " & String.Join(" / ", mensagens) & ")", falha)
         Assert.True(conduzida, GetType(T).Name & " did not open")
