@@ -17,6 +17,8 @@ Public Module Tela
         Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"})
         ComCLS.ConfiguracaoMrCHEF(True, False)
         Licenca_Office = True
+        ' a plain licence, without terminal-server seats (whose checks end the process)
+        Licenca_TerminalServer = "0"
         Config.ConfigUsuarioCodigo = "1"
         Config.ConfigUsuarioNome = "ADMINISTRADOR"
         ClasseFuncoesGerais.ConfigLoja = "1"
