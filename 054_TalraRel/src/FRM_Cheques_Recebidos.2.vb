@@ -181,9 +181,9 @@ Partial Public Class FRM_Cheques_Recebidos
             CmdSelect = CmdSelect & vbTab & "[Data Caixa]"
 
             ' This EXEC string is the command that is logged and loaded into the grid. It passes
-            ' the formatted start and end dates, chkDataCaixa as a boolean through crtBooleano,
+            ' the formatted start and end dates, by the till's day unless chkDataVencimento,
             ' and the store filter without the G. prefix, wrapped in single quotes.
-            CmdSelect = "EXEC [Proc_Rel_52_ChequeRecebido] " & arzDataUmRelatorio & "," & arzDataDoisRelatorio & "," & crtBooleano(chkDataCaixa.Checked) & ",'" & SelecaoLojas & "'"
+            CmdSelect = "EXEC [Proc_Rel_52_ChequeRecebido] " & arzDataUmRelatorio & "," & arzDataDoisRelatorio & "," & crtBooleano(Not chkDataVencimento.Checked) & ",'" & SelecaoLojas & "'"
             ' The exact command text is written to this fixed path before it runs, so the last
             ' query sent can be read from the file.
             Util.FileIO.GravaArquivoTexto("C:\Ms\Misterchefnet\Comando.txt", CmdSelect)

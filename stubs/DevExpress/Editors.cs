@@ -346,6 +346,8 @@ namespace DevExpress.XtraEditors.Repository
         public event EventHandler CheckedChanged;
         internal void OnCheckedChanged(object s, EventArgs e) => CheckedChanged?.Invoke(s, e);
         internal override Type EditorType => typeof(CheckEdit);
+        // a check cell's text is its state, as the callers compare it ("Checked")
+        internal override string DisplayText(object value) => Equals(value, ValueChecked) ? "Checked" : Equals(value, ValueUnchecked) ? "Unchecked" : "";
     }
 
     public class RepositoryItemPictureEdit : RepositoryItem

@@ -661,6 +661,8 @@ namespace DevExpress.XtraGrid.Views.Base
             if (column == null) return "";
             var v = GetRowCellValue(rowHandle, column);
             if (column.ColumnEdit != null) return column.ColumnEdit.DisplayText(v);
+            // a boolean column without an editor of its own shows a check box, whose text is its state
+            if (v is bool b) return b ? "Checked" : "Unchecked";
             var f = column.DisplayFormat.FormatString;
             return v == null || v is DBNull ? "" : f != "" && v is IFormattable x ? (f.Contains("{") ? string.Format(f, v) : x.ToString(f, null)) : Convert.ToString(v);
         }

@@ -19,6 +19,8 @@ Public Class RelatoriosTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Licenca_Multilojas = False
+        Licenca_Office = False
         Limpa()
     End Sub
 
@@ -30,6 +32,7 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Plano de Contas] WHERE [Nome Conta] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Fornecedores] WHERE [Nome Fornecedor] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Motivos Cancelamento] WHERE [Cancelamento] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I32%'")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -170,6 +173,30 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' J-054-130 report 8, Taxa de Franquia (listed with the multi-store licence, whose store list
+    ' starts on this store): the store's sales of the period (not the parts of products, not other
+    ' days) beside its franchise fees
+    <Fact>
+    Public Sub Relatorio8VendasDaLojaComTaxas()
+        Licenca_Multilojas = True
+        Licenca_Multilojas_QTDE = 10
+        Const Dia8 As String = "2026-10-07"
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Composição]) VALUES (993208, 'TESTE I32 PIZZA', 2, 20, 1, '" & Dia8 & "', 0)")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Composição]) VALUES (993209, 'TESTE I32 MASSA', 1, 5, 1, '" & Dia8 & "', 1)")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Composição]) VALUES (993208, 'TESTE I32 PIZZA', 1, 20, 1, '2026-10-08', 0)")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioTaxaFranquia)("8",
+            Sub(t)
+                ' the user ticks this store in the list
+                Dim lojas = CType(Tela.Membro(t, "GridView5"), GridView)
+                lojas.SetRowCellValue(Enumerable.Range(0, lojas.DataRowCount).Single(Function(i) lojas.GetRowCellDisplayText(i, "Código Loja") = "1"), "Marcar", True)
+                Filtra(t, CDate(Dia8), CDate(Dia8))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CInt(vista.GetRowCellValue(i, "Loja")) = 1)
+                Assert.Equal(40D, CDec(vista.GetRowCellValue(linha, "Total Vendido")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ''' <summary>Opens a listing (no period) and presses its Filtrar where it has one.</summary>
     Private Shared Function Listagem(Of T As Form)(ByVal numero As String, ByVal campo As String) As List(Of String)
         Dim valores As New List(Of String)
@@ -202,6 +229,41 @@ Public Class RelatoriosTests
     Public Sub Relatorio59ListaOsMotivosDeCancelamento()
         Ambiente.Consulta("INSERT INTO [Motivos Cancelamento] ([Cancelamento], [Operador]) VALUES ('TESTE I32 DESISTENCIA', 'ADMINISTRADOR')")
         Assert.Contains("TESTE I32 DESISTENCIA", Listagem(Of FRM_Listagem_Motivo_Cancelamento)("59", "Cancelamento"))
+    End Sub
+
+    ' J-054-136 report 51, Listagem de Pontos de Clientes: the points of the customers of the
+    ' operator's stores, not of deleted customers
+    <Fact>
+    Public Sub Relatorio51PontosDosClientes()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Nome Cliente], [Loja], [Pontos], [Pontos Acumulados], [Deletado]) VALUES ('TESTE I32 MARIA', 1, '15', '40', 0)")
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Nome Cliente], [Loja], [Pontos], [Pontos Acumulados], [Deletado]) VALUES ('TESTE I32 JOSE', 1, '9', '9', 1)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Pontos_Cliente)("51",
+            Sub(t)
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Nome Cliente")).StartsWith("TESTE I32")).ToList()
+                Assert.Single(linhas)
+                Assert.Equal("TESTE I32 MARIA", CStr(vista.GetRowCellValue(linhas(0), "Nome Cliente")))
+                Assert.Equal("15", CStr(vista.GetRowCellValue(linhas(0), "Pontos")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-138 report 52, Listagem de Cheques Recebidos: the cheques of the till's day, not the
+    ' other payments
+    <Fact>
+    Public Sub Relatorio52ChequesRecebidos()
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Tipo Pagamento], [Valor Total], [Nº Banco], [Nº Cheque], [Nome Cheque], [Sangria], [Repique]) VALUES (1, '" & Dia & "', 93, 93252, 'CHEQUE', 80, 341, 100123, 'TESTE I32 EMITENTE', 0, 0)")
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Tipo Pagamento], [Valor Total], [Sangria], [Repique]) VALUES (1, '" & Dia & "', 93, 93253, 'DINHEIRO', 20, 0, 0)")
+        Dim mensagens = AbreRelatorio(Of FRM_Cheques_Recebidos)("52",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CInt(vista.GetRowCellValue(i, "Nº Caixa")) = 93).ToList()
+                Assert.Single(linhas)
+                Assert.Equal("TESTE I32 EMITENTE", CStr(vista.GetRowCellValue(linhas(0), "Nome Cheque")))
+                Assert.Equal(80D, CDec(vista.GetRowCellValue(linhas(0), "Valor Total")))
+            End Sub)
+        Assert.Empty(mensagens)
     End Sub
 
 End Class

@@ -54,6 +54,8 @@ Public Module Tela
                                      If conduzida Then Return
                                      Dim tela = Application.OpenForms.OfType(Of T)().FirstOrDefault()
                                      If tela Is Nothing OrElse Not tela.Visible Then Return
+                                     ' not while its Load runs (a DoEvents in Load runs this timer): once it is shown
+                                     If Not CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(tela)) Then Return
                                      conduzida = True
                                      relogio.Stop()
                                      Try
