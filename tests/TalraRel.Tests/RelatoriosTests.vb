@@ -33,6 +33,7 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Fornecedores] WHERE [Nome Fornecedor] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Motivos Cancelamento] WHERE [Cancelamento] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Livros Fiscais] WHERE [Nº Serie ECF] LIKE 'TESTEI32%'")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -264,6 +265,25 @@ Public Class RelatoriosTests
                 Assert.Equal(80D, CDec(vista.GetRowCellValue(linhas(0), "Valor Total")))
             End Sub)
         Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-139 report 72, Reduções Z: the Z readings of the period; "Apenas manual" leaves out those
+    ' the printer wrote
+    <Fact>
+    Public Sub Relatorio72ReducoesZ()
+        Ambiente.Consulta("INSERT INTO [Livros Fiscais] ([Loja], [Data Movimento], [Nº ECF Estabelecimento], [Nº Serie ECF], [Contador Z Final], [Operador], [Manual]) VALUES (1, '" & Dia & "', '1', 'TESTEI32A', 120, 'ADMINISTRADOR', 0)")
+        Ambiente.Consulta("INSERT INTO [Livros Fiscais] ([Loja], [Data Movimento], [Nº ECF Estabelecimento], [Nº Serie ECF], [Contador Z Final], [Operador], [Manual]) VALUES (1, '" & Dia & "', '2', 'TESTEI32B', 121, 'ADMINISTRADOR', 1)")
+        Dim series As New List(Of String)
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Reducao_Z)("72",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                series.Add(String.Join(",", Coluna(t, "GridView1", "Nº Serie ECF").Where(Function(n) n.StartsWith("TESTEI32")).OrderBy(Function(n) n)))
+                CType(Tela.Membro(t, "chkApenasManual"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                series.Add(String.Join(",", Coluna(t, "GridView1", "Nº Serie ECF").Where(Function(n) n.StartsWith("TESTEI32"))))
+            End Sub)
+        Assert.Empty(mensagens)
+        Assert.Equal({"TESTEI32A,TESTEI32B", "TESTEI32B"}, series)
     End Sub
 
 End Class
