@@ -34,6 +34,7 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Motivos Cancelamento] WHERE [Cancelamento] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Livros Fiscais] WHERE [Nº Serie ECF] LIKE 'TESTEI32%'")
+        Ambiente.Consulta("DELETE FROM [Comissões] WHERE [Código Cliente] = 993236")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -194,6 +195,27 @@ Public Class RelatoriosTests
                 Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
                 Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CInt(vista.GetRowCellValue(i, "Loja")) = 1)
                 Assert.Equal(40D, CDec(vista.GetRowCellValue(linha, "Total Vendido")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-142 report 36, Tempos de Entregas: the average times of the period's deliveries by the
+    ' customers' district (a tip row is no delivery)
+    <Fact>
+    Public Sub Relatorio36TemposDeEntregaPorBairro()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Bairro], [Loja]) VALUES (993236, 'TESTE I32 CLIENTE', 'TESTE I32 BAIRRO', 1)")
+        For Each entrega In {"20, 40, 10, 30, 0", "40, 60, 20, 30, 0", "90, 90, 90, 90, 1"}
+            Ambiente.Consulta("INSERT INTO [Comissões] ([Código Cliente], [Loja], [Data Caixa], [Entrega], [Código Vendedor], [Tempo Entrega], [Tempo Total Entrega], [Tempo Preparo], [Tempo Combinado], [Repique]) VALUES (993236, 1, '" & Dia & "', 1, 1, " & entrega & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioTemposEntrega)("36",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Bairro")) = "TESTE I32 BAIRRO")
+                Assert.Equal(TimeSpan.FromMinutes(30), vista.GetRowCellValue(linha, "Entrega Viagem"))
+                Assert.Equal(TimeSpan.FromMinutes(50), vista.GetRowCellValue(linha, "Entrega Total"))
+                Assert.Equal(TimeSpan.FromMinutes(15), vista.GetRowCellValue(linha, "Preparo"))
+                Assert.Equal(TimeSpan.FromMinutes(0), vista.GetRowCellValue(linha, "Diferença Real"))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
