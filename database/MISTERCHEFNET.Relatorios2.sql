@@ -58,3 +58,19 @@ AND (ISNULL(@Terminais, '') = '' OR CHARINDEX(',' + CAST(P.[Nº Terminal] AS var
 GROUP BY P.[Loja], P.[Nº Caixa], P.[Imposto], E.[PER_REDUCAO_BC_ICMS]
 ORDER BY P.[Loja], P.[Nº Caixa], P.[Imposto]
 GO
+CREATE PROCEDURE [Proc_Rel_9_ProdutosCancelados]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- the items cancelled in the till days of the period, with their waiter's name, by day and time of the cancellation;
+-- @SelecaoLojas: the screen's store condition on P (e.g. (P.Loja =1 or P.Loja =2))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT P.[Mesa], P.[Garçom], P.[Código Produto], P.[Nome Produto], P.[Quantidade], P.[Situação], P.[Operador], P.[Motivo],
+P.[Data/Hora Exclusão], P.[Data Caixa], P.[Numero Sequencia], P.[Período], P.[Nº Cupom], F.[Nome Funcionário] AS [Atendente], P.[Preço],
+P.[Quantidade] * P.[Preço] AS [Total]
+FROM [Pedidos Cancelados] P LEFT OUTER JOIN [Funcionários] F ON P.[Garçom] = F.[Código Funcionário] AND P.[Loja] = F.[Loja]
+WHERE P.[Data Caixa] >= @Inicio AND P.[Data Caixa] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+ORDER BY P.[Data Caixa], P.[Data/Hora Exclusão]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO

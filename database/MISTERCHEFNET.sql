@@ -5029,7 +5029,15 @@ CREATE TABLE [Pedidos Cancelados] (
 [Nome Produto] varchar(100) NULL,
 [Preço] decimal(18,4) NULL,
 [Quantidade] decimal(18,4) NULL,
-[Observação] varchar(255) NULL
+[Observação] varchar(255) NULL,
+[Garçom] int NULL,
+[Situação] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
+[Data/Hora Exclusão] datetime NULL,
+[Numero Sequencia] int NULL,
+[Período] varchar(100) NULL,
+[Nº Cupom] int NULL
 )
 GO
 CREATE TABLE [Pedidos Cancelados ECF] (
@@ -12916,11 +12924,6 @@ CREATE PROCEDURE [Proc_Rel_91_PedidosOnline]
 @Loja int = NULL
 AS
 SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Movimento ECF] BETWEEN @SelecaoEstadoInicio AND @SelecaoEstadoFim
-GO
-CREATE PROCEDURE [Proc_Rel_9_ProdutosCancelados]
-@Promo_Data_Inicio datetime = NULL
-AS
-SELECT * FROM [Produto]
 GO
 CREATE PROCEDURE [Procura_Cartoes_Pagos_Carrega_Grade]
 AS

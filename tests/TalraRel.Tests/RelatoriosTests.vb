@@ -35,6 +35,7 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Livros Fiscais] WHERE [Nº Serie ECF] LIKE 'TESTEI32%'")
         Ambiente.Consulta("DELETE FROM [Comissões] WHERE [Código Cliente] = 993236")
+        Ambiente.Consulta("DELETE FROM [Pedidos Cancelados] WHERE [Nome Produto] LIKE 'TESTE I32%'")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -195,6 +196,25 @@ Public Class RelatoriosTests
                 Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
                 Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CInt(vista.GetRowCellValue(i, "Loja")) = 1)
                 Assert.Equal(40D, CDec(vista.GetRowCellValue(linha, "Total Vendido")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-131 report 9, Produtos Cancelados: the items cancelled in the period with the waiter's
+    ' name, reason and value; not those of another day
+    <Fact>
+    Public Sub Relatorio9ProdutosCancelados()
+        Ambiente.Consulta("INSERT INTO [Pedidos Cancelados] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Mesa], [Garçom], [Motivo], [Operador], [Data/Hora Exclusão]) VALUES (993209, 'TESTE I32 CERVEJA', 2, 8.5, 1, '" & Dia & "', 12, 1, 'TESTE I32 ERRO', 'ADMINISTRADOR', '" & Dia & " 21:10:00')")
+        Ambiente.Consulta("INSERT INTO [Pedidos Cancelados] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Mesa], [Garçom]) VALUES (993209, 'TESTE I32 CERVEJA', 1, 8.5, 1, '2026-11-04', 12, 1)")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutosCancelados)("9",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 CERVEJA").ToList()
+                Assert.Single(linhas)
+                Assert.Equal(17D, CDec(vista.GetRowCellValue(linhas(0), "Total")))
+                Assert.Equal("TESTE I32 ERRO", CStr(vista.GetRowCellValue(linhas(0), "Motivo")))
+                Assert.Equal("ADMINISTRADOR", CStr(vista.GetRowCellValue(linhas(0), "Atendente")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
