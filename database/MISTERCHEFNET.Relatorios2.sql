@@ -74,3 +74,45 @@ WHERE P.[Data Caixa] >= @Inicio AND P.[Data Caixa] <= @Fim AND ' + ISNULL(NULLIF
 ORDER BY P.[Data Caixa], P.[Data/Hora Exclusão]'
 EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
 GO
+CREATE PROCEDURE [Proc_Rel_2_ComissoesPeriodo]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Salao bit = 0,
+@Entrega bit = 0,
+@PorData bit = 0,
+@PorPeriodo bit = 0,
+@SelecaoLojasC varchar(4000) = NULL,
+@AtendenteAgente bit = 0
+AS
+-- each attendant's service (Comissões) in the till days of the period: attendances, the expected 10% of the products
+-- sold with service charge, what was taken (tips apart), the tips, the total and what the attendant receives at the
+-- percentages of his register; @Salao only tables and cards, @Entrega only delivery; @PorData, @PorPeriodo one row a
+-- day, a shift; @SelecaoLojasC the screen's store condition on C (e.g. (C.Loja =1 or C.Loja =2));
+-- @AtendenteAgente: the expected value also counts the products sold with the attendant as travel agent
+DECLARE @Lojas nvarchar(4000)
+DECLARE @Setor nvarchar(200)
+DECLARE @Filtro nvarchar(1000)
+DECLARE @Comando nvarchar(4000)
+SET @Lojas = REPLACE(ISNULL(NULLIF(@SelecaoLojasC, ''), '(1 = 1)'), 'C.', '')
+SET @Setor = N''
+IF @Salao = 1 SET @Setor = N'Entrega = 0 AND Balcão = 0 AND '
+ELSE IF @Entrega = 1 SET @Setor = N'Entrega = 1 AND '
+SET @Filtro = N'[Data Caixa] >= @Inicio AND [Data Caixa] <= @Fim AND ' + @Lojas
+IF @PorData = 1 SET @Filtro = @Filtro + N' AND [Data Caixa] = C.[Data Caixa]'
+IF @PorPeriodo = 1 SET @Filtro = @Filtro + N' AND Período = C.Período'
+SET @Comando = N'SELECT C.[Código Vendedor], ' + CASE WHEN @PorData = 1 THEN N'C.[Data Caixa], ' ELSE N'' END
++ N'F.[Nome Funcionário] AS [Atendente], C.[Loja], ' + CASE WHEN @PorPeriodo = 1 THEN N'C.[Período], ' ELSE N'' END
++ N'(SELECT COUNT([Nº Cupom]) FROM [Comissões] WHERE ' + @Setor + N'[Código Vendedor] = C.[Código Vendedor] AND Repique = 0 AND ' + @Filtro + N') AS [Atendimentos],
+(SELECT SUM(Quantidade * Preço) * .1 FROM [Produto] WHERE (Garçom = C.[Código Vendedor]' + CASE WHEN @AtendenteAgente = 1 THEN N' OR CodigoAgenteTuristico = C.[Código Vendedor]' ELSE N'' END + N') AND [Cobrar Serviço] = 1 AND ' + @Filtro + N') AS [Esperado],
+(SELECT SUM(Valor) FROM [Comissões] WHERE ' + @Setor + N'[Código Vendedor] = C.[Código Vendedor] AND Repique = 0 AND ' + @Filtro + N') AS [Realizado],
+(SELECT SUM(Valor) FROM [Comissões] WHERE ' + @Setor + N'[Código Vendedor] = C.[Código Vendedor] AND Repique = 1 AND ' + @Filtro + N') AS [Repique],
+(SELECT SUM(Valor) FROM [Comissões] WHERE ' + @Setor + N'[Código Vendedor] = C.[Código Vendedor] AND ' + @Filtro + N') AS [Total],
+ISNULL((SELECT SUM(Valor) FROM [Comissões] WHERE ' + @Setor + N'[Código Vendedor] = C.[Código Vendedor] AND Repique = 0 AND ' + @Filtro + N') * (F.[Comissão] / 100), 0)
++ ISNULL((SELECT SUM(Valor) FROM [Comissões] WHERE ' + @Setor + N'[Código Vendedor] = C.[Código Vendedor] AND Repique = 1 AND ' + @Filtro + N') * (F.[Repique] / 100), 0) AS [Receber],
+F.[Comissão], F.[Repique] AS [Percentual Repique]
+FROM [Comissões] C LEFT OUTER JOIN [Funcionários] F ON C.[Código Vendedor] = F.[Código Funcionário] AND C.[Loja] = F.[Loja]
+WHERE ' + CASE WHEN @Salao = 1 THEN N'C.Entrega = 0 AND C.Balcão = 0 AND ' WHEN @Entrega = 1 THEN N'C.Entrega = 1 AND ' ELSE N'' END
++ N'C.[Data Caixa] >= @Inicio AND C.[Data Caixa] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojasC, ''), '(1 = 1)') + N' AND ISNULL(C.[Retirada Balcão], 0) = 0
+GROUP BY C.[Código Vendedor], ' + CASE WHEN @PorData = 1 THEN N'C.[Data Caixa], ' ELSE N'' END + N'F.[Nome Funcionário], F.[Comissão], C.[Loja], F.[Repique]' + CASE WHEN @PorPeriodo = 1 THEN N', C.[Período]' ELSE N'' END
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO

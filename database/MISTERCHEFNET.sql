@@ -12771,18 +12771,6 @@ CREATE PROCEDURE [Proc_Rel_26_Observacao]
 AS
 SELECT * FROM [Observações]
 GO
-CREATE PROCEDURE [Proc_Rel_2_ComissoesPeriodo]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@ChkSalao bit = NULL,
-@ChkEntrega bit = NULL,
-@ChkData bit = NULL,
-@Período varchar(255) = NULL,
-@x01SelecaoLojasC varchar(255) = NULL,
-@AtendenteAgente bit = NULL
-AS
-SELECT * FROM [Comissões] WHERE [Data Caixa] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
-GO
 CREATE PROCEDURE [Proc_Rel_31_Descontos]
 @arzDataUmRelatorio datetime = NULL,
 @arzDataDoisRelatorio datetime = NULL,

@@ -36,6 +36,8 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Livros Fiscais] WHERE [Nº Serie ECF] LIKE 'TESTEI32%'")
         Ambiente.Consulta("DELETE FROM [Comissões] WHERE [Código Cliente] = 993236")
         Ambiente.Consulta("DELETE FROM [Pedidos Cancelados] WHERE [Nome Produto] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Comissões] WHERE [Código Vendedor] = 9932")
+        Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9932")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -108,6 +110,28 @@ Public Class RelatoriosTests
         Dim planilha = IO.File.ReadAllText(arquivo)
         Assert.Contains("TESTE I32 SUCO", planilha)
         Assert.Contains("16.5", planilha)
+    End Sub
+
+    ' J-054-125 report 2, Comissões por Período: an attendant's service of the period, tips apart,
+    ' and what he receives at his register's percentages (10% of the service, 50% of the tips)
+    <Fact>
+    Public Sub Relatorio2ComissaoDoAtendente()
+        Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Loja], [Comissão], [Repique]) VALUES (9932, 'TESTE I32 GARCOM', 1, '10', '50')")
+        For Each servico In {"1, 30, 0", "2, 20, 0", "3, 8, 1"}
+            Ambiente.Consulta("INSERT INTO [Comissões] ([Código Vendedor], [Loja], [Data Caixa], [Entrega], [Retirada Balcão], [Nº Cupom], [Valor], [Repique]) VALUES (9932, 1, '" & Dia & "', 0, 0, " & servico & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComissoes)("2",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Atendente")) = "TESTE I32 GARCOM")
+                Assert.Equal(2, CInt(vista.GetRowCellValue(linha, "Atendimentos")))
+                Assert.Equal(50D, CDec(vista.GetRowCellValue(linha, "Realizado")))
+                Assert.Equal(8D, CDec(vista.GetRowCellValue(linha, "Repique")))
+                Assert.Equal(58D, CDec(vista.GetRowCellValue(linha, "Total")))
+                Assert.Equal(9D, CDec(vista.GetRowCellValue(linha, "Receber")))
+            End Sub)
+        Assert.Empty(mensagens)
     End Sub
 
     ' J-054-139 report 77, Venda por Alíquota Efetiva: a seeded sale of a product taxed at 18% with
