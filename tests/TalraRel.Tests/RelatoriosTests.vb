@@ -112,6 +112,22 @@ Public Class RelatoriosTests
         Assert.Contains("16.5", planilha)
     End Sub
 
+    ' report 1 with none of the kinds of sale (ECF, PED, CNFM) checked: it says so and shows nothing
+    <Fact>
+    Public Sub Relatorio1SemTipoDeVendaAvisa()
+        Dim linhas As Integer = -1
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutosVendidos)("1",
+            Sub(t)
+                For Each caixa In {"chkECF", "chkPED", "chkCNFM"}
+                    CType(Tela.Membro(t, caixa), DevExpress.XtraEditors.CheckEdit).Checked = False
+                Next
+                Filtra(t, CDate(Dia), CDate(Dia))
+                linhas = CType(Tela.Membro(t, "GridView2"), GridView).DataRowCount
+            End Sub)
+        Assert.Equal({"Ao menos uma das opções de venda deve permanecer marcado (ECF, PED, CNFM)"}, mensagens)
+        Assert.Equal(0, linhas)
+    End Sub
+
     ' J-054-125 report 2, Comissões por Período: an attendant's service of the period, tips apart,
     ' and what he receives at his register's percentages (10% of the service, 50% of the tips)
     <Fact>
