@@ -5087,7 +5087,15 @@ CREATE TABLE [Pedidos Cancelados] (
 [Nome Produto] varchar(100) NULL,
 [Preço] decimal(18,4) NULL,
 [Quantidade] decimal(18,4) NULL,
-[Observação] varchar(255) NULL
+[Observação] varchar(255) NULL,
+[Garçom] int NULL,
+[Situação] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
+[Data/Hora Exclusão] datetime NULL,
+[Numero Sequencia] int NULL,
+[Período] varchar(100) NULL,
+[Nº Cupom] int NULL
 )
 GO
 CREATE TABLE [Pedidos Cancelados ECF] (
@@ -12902,18 +12910,6 @@ CREATE PROCEDURE [Proc_Rel_26_Observacao]
 AS
 SELECT * FROM [Observações]
 GO
-CREATE PROCEDURE [Proc_Rel_2_ComissoesPeriodo]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@ChkSalao bit = NULL,
-@ChkEntrega bit = NULL,
-@ChkData bit = NULL,
-@Período varchar(255) = NULL,
-@x01SelecaoLojasC varchar(255) = NULL,
-@AtendenteAgente bit = NULL
-AS
-SELECT * FROM [Comissões] WHERE [Data Caixa] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
-GO
 CREATE PROCEDURE [Proc_Rel_31_Descontos]
 @arzDataUmRelatorio datetime = NULL,
 @arzDataDoisRelatorio datetime = NULL,
@@ -13055,11 +13051,6 @@ CREATE PROCEDURE [Proc_Rel_91_PedidosOnline]
 @Loja int = NULL
 AS
 SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Movimento ECF] BETWEEN @SelecaoEstadoInicio AND @SelecaoEstadoFim
-GO
-CREATE PROCEDURE [Proc_Rel_9_ProdutosCancelados]
-@Promo_Data_Inicio datetime = NULL
-AS
-SELECT * FROM [Produto]
 GO
 CREATE PROCEDURE [Procura_Cartoes_Pagos_Carrega_Grade]
 AS

@@ -19,6 +19,8 @@ Public Class RelatoriosTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Licenca_Multilojas = False
+        Licenca_Office = False
         Limpa()
     End Sub
 
@@ -30,6 +32,12 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Plano de Contas] WHERE [Nome Conta] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Fornecedores] WHERE [Nome Fornecedor] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Motivos Cancelamento] WHERE [Cancelamento] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Livros Fiscais] WHERE [Nº Serie ECF] LIKE 'TESTEI32%'")
+        Ambiente.Consulta("DELETE FROM [Comissões] WHERE [Código Cliente] = 993236")
+        Ambiente.Consulta("DELETE FROM [Pedidos Cancelados] WHERE [Nome Produto] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Comissões] WHERE [Código Vendedor] = 9932")
+        Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9932")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -104,6 +112,44 @@ Public Class RelatoriosTests
         Assert.Contains("16.5", planilha)
     End Sub
 
+    ' report 1 with none of the kinds of sale (ECF, PED, CNFM) checked: it says so and shows nothing
+    <Fact>
+    Public Sub Relatorio1SemTipoDeVendaAvisa()
+        Dim linhas As Integer = -1
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutosVendidos)("1",
+            Sub(t)
+                For Each caixa In {"chkECF", "chkPED", "chkCNFM"}
+                    CType(Tela.Membro(t, caixa), DevExpress.XtraEditors.CheckEdit).Checked = False
+                Next
+                Filtra(t, CDate(Dia), CDate(Dia))
+                linhas = CType(Tela.Membro(t, "GridView2"), GridView).DataRowCount
+            End Sub)
+        Assert.Equal({"Ao menos uma das opções de venda deve permanecer marcado (ECF, PED, CNFM)"}, mensagens)
+        Assert.Equal(0, linhas)
+    End Sub
+
+    ' J-054-125 report 2, Comissões por Período: an attendant's service of the period, tips apart,
+    ' and what he receives at his register's percentages (10% of the service, 50% of the tips)
+    <Fact>
+    Public Sub Relatorio2ComissaoDoAtendente()
+        Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Loja], [Comissão], [Repique]) VALUES (9932, 'TESTE I32 GARCOM', 1, '10', '50')")
+        For Each servico In {"1, 30, 0", "2, 20, 0", "3, 8, 1"}
+            Ambiente.Consulta("INSERT INTO [Comissões] ([Código Vendedor], [Loja], [Data Caixa], [Entrega], [Retirada Balcão], [Nº Cupom], [Valor], [Repique]) VALUES (9932, 1, '" & Dia & "', 0, 0, " & servico & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComissoes)("2",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Atendente")) = "TESTE I32 GARCOM")
+                Assert.Equal(2, CInt(vista.GetRowCellValue(linha, "Atendimentos")))
+                Assert.Equal(50D, CDec(vista.GetRowCellValue(linha, "Realizado")))
+                Assert.Equal(8D, CDec(vista.GetRowCellValue(linha, "Repique")))
+                Assert.Equal(58D, CDec(vista.GetRowCellValue(linha, "Total")))
+                Assert.Equal(9D, CDec(vista.GetRowCellValue(linha, "Receber")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' J-054-139 report 77, Venda por Alíquota Efetiva: a seeded sale of a product taxed at 18% with
     ' a 40% base reduction shows by store and till at its effective rate, 10.8%, with its base and tax
     <Fact>
@@ -170,6 +216,70 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' J-054-130 report 8, Taxa de Franquia (listed with the multi-store licence, whose store list
+    ' starts on this store): the store's sales of the period (not the parts of products, not other
+    ' days) beside its franchise fees
+    <Fact>
+    Public Sub Relatorio8VendasDaLojaComTaxas()
+        Licenca_Multilojas = True
+        Licenca_Multilojas_QTDE = 10
+        Const Dia8 As String = "2026-10-07"
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Composição]) VALUES (993208, 'TESTE I32 PIZZA', 2, 20, 1, '" & Dia8 & "', 0)")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Composição]) VALUES (993209, 'TESTE I32 MASSA', 1, 5, 1, '" & Dia8 & "', 1)")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Composição]) VALUES (993208, 'TESTE I32 PIZZA', 1, 20, 1, '2026-10-08', 0)")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioTaxaFranquia)("8",
+            Sub(t)
+                ' the user ticks this store in the list
+                Dim lojas = CType(Tela.Membro(t, "GridView5"), GridView)
+                lojas.SetRowCellValue(Enumerable.Range(0, lojas.DataRowCount).Single(Function(i) lojas.GetRowCellDisplayText(i, "Código Loja") = "1"), "Marcar", True)
+                Filtra(t, CDate(Dia8), CDate(Dia8))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CInt(vista.GetRowCellValue(i, "Loja")) = 1)
+                Assert.Equal(40D, CDec(vista.GetRowCellValue(linha, "Total Vendido")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-131 report 9, Produtos Cancelados: the items cancelled in the period with the waiter's
+    ' name, reason and value; not those of another day
+    <Fact>
+    Public Sub Relatorio9ProdutosCancelados()
+        Ambiente.Consulta("INSERT INTO [Pedidos Cancelados] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Mesa], [Garçom], [Motivo], [Operador], [Data/Hora Exclusão]) VALUES (993209, 'TESTE I32 CERVEJA', 2, 8.5, 1, '" & Dia & "', 12, 1, 'TESTE I32 ERRO', 'ADMINISTRADOR', '" & Dia & " 21:10:00')")
+        Ambiente.Consulta("INSERT INTO [Pedidos Cancelados] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Mesa], [Garçom]) VALUES (993209, 'TESTE I32 CERVEJA', 1, 8.5, 1, '2026-11-04', 12, 1)")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutosCancelados)("9",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 CERVEJA").ToList()
+                Assert.Single(linhas)
+                Assert.Equal(17D, CDec(vista.GetRowCellValue(linhas(0), "Total")))
+                Assert.Equal("TESTE I32 ERRO", CStr(vista.GetRowCellValue(linhas(0), "Motivo")))
+                Assert.Equal("ADMINISTRADOR", CStr(vista.GetRowCellValue(linhas(0), "Atendente")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-142 report 36, Tempos de Entregas: the average times of the period's deliveries by the
+    ' customers' district (a tip row is no delivery)
+    <Fact>
+    Public Sub Relatorio36TemposDeEntregaPorBairro()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Bairro], [Loja]) VALUES (993236, 'TESTE I32 CLIENTE', 'TESTE I32 BAIRRO', 1)")
+        For Each entrega In {"20, 40, 10, 30, 0", "40, 60, 20, 30, 0", "90, 90, 90, 90, 1"}
+            Ambiente.Consulta("INSERT INTO [Comissões] ([Código Cliente], [Loja], [Data Caixa], [Entrega], [Código Vendedor], [Tempo Entrega], [Tempo Total Entrega], [Tempo Preparo], [Tempo Combinado], [Repique]) VALUES (993236, 1, '" & Dia & "', 1, 1, " & entrega & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioTemposEntrega)("36",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Bairro")) = "TESTE I32 BAIRRO")
+                Assert.Equal(TimeSpan.FromMinutes(30), vista.GetRowCellValue(linha, "Entrega Viagem"))
+                Assert.Equal(TimeSpan.FromMinutes(50), vista.GetRowCellValue(linha, "Entrega Total"))
+                Assert.Equal(TimeSpan.FromMinutes(15), vista.GetRowCellValue(linha, "Preparo"))
+                Assert.Equal(TimeSpan.FromMinutes(0), vista.GetRowCellValue(linha, "Diferença Real"))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ''' <summary>Opens a listing (no period) and presses its Filtrar where it has one.</summary>
     Private Shared Function Listagem(Of T As Form)(ByVal numero As String, ByVal campo As String) As List(Of String)
         Dim valores As New List(Of String)
@@ -202,6 +312,60 @@ Public Class RelatoriosTests
     Public Sub Relatorio59ListaOsMotivosDeCancelamento()
         Ambiente.Consulta("INSERT INTO [Motivos Cancelamento] ([Cancelamento], [Operador]) VALUES ('TESTE I32 DESISTENCIA', 'ADMINISTRADOR')")
         Assert.Contains("TESTE I32 DESISTENCIA", Listagem(Of FRM_Listagem_Motivo_Cancelamento)("59", "Cancelamento"))
+    End Sub
+
+    ' J-054-136 report 51, Listagem de Pontos de Clientes: the points of the customers of the
+    ' operator's stores, not of deleted customers
+    <Fact>
+    Public Sub Relatorio51PontosDosClientes()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Nome Cliente], [Loja], [Pontos], [Pontos Acumulados], [Deletado]) VALUES ('TESTE I32 MARIA', 1, '15', '40', 0)")
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Nome Cliente], [Loja], [Pontos], [Pontos Acumulados], [Deletado]) VALUES ('TESTE I32 JOSE', 1, '9', '9', 1)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Pontos_Cliente)("51",
+            Sub(t)
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Nome Cliente")).StartsWith("TESTE I32")).ToList()
+                Assert.Single(linhas)
+                Assert.Equal("TESTE I32 MARIA", CStr(vista.GetRowCellValue(linhas(0), "Nome Cliente")))
+                Assert.Equal("15", CStr(vista.GetRowCellValue(linhas(0), "Pontos")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-138 report 52, Listagem de Cheques Recebidos: the cheques of the till's day, not the
+    ' other payments
+    <Fact>
+    Public Sub Relatorio52ChequesRecebidos()
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Tipo Pagamento], [Valor Total], [Nº Banco], [Nº Cheque], [Nome Cheque], [Sangria], [Repique]) VALUES (1, '" & Dia & "', 93, 93252, 'CHEQUE', 80, 341, 100123, 'TESTE I32 EMITENTE', 0, 0)")
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Tipo Pagamento], [Valor Total], [Sangria], [Repique]) VALUES (1, '" & Dia & "', 93, 93253, 'DINHEIRO', 20, 0, 0)")
+        Dim mensagens = AbreRelatorio(Of FRM_Cheques_Recebidos)("52",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CInt(vista.GetRowCellValue(i, "Nº Caixa")) = 93).ToList()
+                Assert.Single(linhas)
+                Assert.Equal("TESTE I32 EMITENTE", CStr(vista.GetRowCellValue(linhas(0), "Nome Cheque")))
+                Assert.Equal(80D, CDec(vista.GetRowCellValue(linhas(0), "Valor Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-139 report 72, Reduções Z: the Z readings of the period; "Apenas manual" leaves out those
+    ' the printer wrote
+    <Fact>
+    Public Sub Relatorio72ReducoesZ()
+        Ambiente.Consulta("INSERT INTO [Livros Fiscais] ([Loja], [Data Movimento], [Nº ECF Estabelecimento], [Nº Serie ECF], [Contador Z Final], [Operador], [Manual]) VALUES (1, '" & Dia & "', '1', 'TESTEI32A', 120, 'ADMINISTRADOR', 0)")
+        Ambiente.Consulta("INSERT INTO [Livros Fiscais] ([Loja], [Data Movimento], [Nº ECF Estabelecimento], [Nº Serie ECF], [Contador Z Final], [Operador], [Manual]) VALUES (1, '" & Dia & "', '2', 'TESTEI32B', 121, 'ADMINISTRADOR', 1)")
+        Dim series As New List(Of String)
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Reducao_Z)("72",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                series.Add(String.Join(",", Coluna(t, "GridView1", "Nº Serie ECF").Where(Function(n) n.StartsWith("TESTEI32")).OrderBy(Function(n) n)))
+                CType(Tela.Membro(t, "chkApenasManual"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                series.Add(String.Join(",", Coluna(t, "GridView1", "Nº Serie ECF").Where(Function(n) n.StartsWith("TESTEI32"))))
+            End Sub)
+        Assert.Empty(mensagens)
+        Assert.Equal({"TESTEI32A,TESTEI32B", "TESTEI32B"}, series)
     End Sub
 
 End Class
