@@ -28,3 +28,5 @@ load MISTERCHEFNET "${main[@]}"
 load MISTERCHEFNETFOTOS "$here/MISTERCHEFNETFOTOS.sql"
 load DRAVEDEX "${main[@]}"
 load SELLERIONET "${main[@]}"
+# the vendor's support database, which 019's support screens reach through the consultasmaster service
+load MASTERNET "$here/SUPORTE.sql"

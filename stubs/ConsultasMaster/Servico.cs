@@ -2,7 +2,10 @@
 // http://tempuri.org/ServicoMaster/consultasmaster) on 127.0.0.1: RetonaConsultaPeltebex runs the
 // query on the central database named in the request (a database of the SQL Server stand-in) and
 // answers the DataSet as the asmx does (schema and diffgram), which also answers the menu version
-// probe; EnviaEmail accepts the mail into a folder, one file per mail. Other operations fault.
+// probe; RetonaConsulta runs the command it is sent on the support database the caller signs in
+// to (its Login, "masternet": MASTERNET, database/SUPORTE.sql) and RetonaConsultaUsuario answers
+// that database's user of the login and password given (UsuariosSelect); EnviaEmail accepts the
+// mail into a folder, one file per mail. Other operations fault.
 // Use: mono ConsultasMaster.exe <http prefix, e.g. http://127.0.0.1:8731/> <SQL server> <mail folder>
 using System;
 using System.Data;
@@ -56,12 +59,22 @@ namespace ConsultasMaster
                 try
                 {
                     string nome = operacao.Name.LocalName;
-                    if (nome == "RetonaConsultaPeltebex")
+                    if (nome == "RetonaConsultaPeltebex" || nome == "RetonaConsulta" || nome == "RetonaConsultaUsuario")
                     {
                         DataSet ds = new DataSet("NewDataSet");
-                        string conexao = "data source=" + servidorSql + ";database=" + arg("Banco") + ";UID=sa;pwd=;Pooling=false";
-                        using (SqlDataAdapter adapter = new SqlDataAdapter(arg("QueryCmd"), conexao))
+                        string banco = nome == "RetonaConsultaPeltebex" ? arg("Banco") : arg("Login");
+                        string conexao = "data source=" + servidorSql + ";database=" + banco + ";UID=sa;pwd=;Pooling=false";
+                        using (SqlDataAdapter adapter = new SqlDataAdapter(nome == "RetonaConsultaPeltebex" ? arg("QueryCmd") : arg("consulta"), conexao))
+                        {
+                            if (nome == "RetonaConsultaUsuario")
+                            {
+                                adapter.SelectCommand.CommandText = "UsuariosSelect";
+                                adapter.SelectCommand.CommandType = CommandType.StoredProcedure;
+                                adapter.SelectCommand.Parameters.AddWithValue("@Login", arg("LoginSistema"));
+                                adapter.SelectCommand.Parameters.AddWithValue("@Senha", arg("SenhaSistema"));
+                            }
                             adapter.Fill(ds);
+                        }
                         w.WriteStartElement(nome + "Response", Ns);
                         w.WriteStartElement(nome + "Result", Ns);
                         ds.WriteXmlSchema(w);

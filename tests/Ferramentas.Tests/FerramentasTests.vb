@@ -301,7 +301,41 @@ Public Class FerramentasTests
         End Using
     End Sub
 
+    ' J-019-13: Suporte › Visita Mensal Master opens the technician's login through the
+    ' consultasmaster service (the address misterchefnet.ini gives): it shows the support
+    ' database's version, and a password that database's user does not have is refused
+    <Fact>
+    Public Sub VisitaMensalRecusaSenhaErrada()
+        Consulta("MASTERNET", "DELETE FROM [Versão Master]; DELETE FROM [Usuarios] WHERE [Login] = 'tecnico991'; " &
+                 "INSERT INTO [Versão Master] ([Versao]) VALUES ('Versão 9.91'); " &
+                 "INSERT INTO [Usuarios] ([Nome Funcionário], [Login], [Senha], [Empresa], [Tecnico]) VALUES ('TECNICO 991', 'tecnico991', 'segredo', 991, 1)")
+        File.AppendAllLines(Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Misterchefnet.ini"), {"[ConsultasMaster]", "URL=http://127.0.0.1:8731/consultasmaster.asmx"})
+        ' the service's client as the program makes it at its start, from that setting
+        Funcoes.GetField("OpenWeb").SetValue(Nothing, Activator.CreateInstance(Funcoes.GetField("OpenWeb").FieldType))
+        Dim servico = ConsultasMaster.Servico.Iniciar("http://127.0.0.1:8731/", "localhost", Path.Combine(Ambiente.Pasta, "emails"))
+        Try
+            Using tela = NovaTela()
+                Respondendo(Sub() Item(tela, "btnMenuVisitaMensalMaster").PerformClick())
+                Using login = Application.OpenForms.OfType(Of FRM_Password_TELSAREX)().Single()
+                    Assert.Equal("Versão 9.91", Campo(Of Control)(login, "lblRodaPe").Text)
+                    Campo(Of Control)(login, "txtUsuario").Text = "tecnico991"
+                    Campo(Of Control)(login, "txtSenha").Text = "outra"
+                    Dim mensagens = Respondendo(Sub() Campo(Of Button)(login, "btnOK").PerformClick())
+                    Assert.Contains(mensagens, Function(m) m.Contains("Acesso negado"))
+                    login.Close()
+                End Using
+            End Using
+        Finally
+            servico.Stop()
+            Consulta("MASTERNET", "DELETE FROM [Usuarios] WHERE [Login] = 'tecnico991'; DELETE FROM [Versão Master]")
+        End Try
+    End Sub
+
     ' ---------- helpers ----------
+
+    Private Shared Function Campo(Of T)(ByVal tela As Form, ByVal nome As String) As T
+        Return CType(tela.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(tela), T)
+    End Function
 
     ' the main window as its constructor leaves it after the licence check: its designer only
     Private Shared Function NovaTela() As Frm_Ferramentas

@@ -37,7 +37,7 @@ Namespace WebReferenceTELSAREX
         
         Public Sub New()
             MyBase.New
-            Me.Url = "http://www.vendor.example/masterservice/consultasmaster.asmx"
+            Me.Url = ClassesMisterChefNet.Configuracoes.Config.LeDadoArquivoIni("ConsultasMaster", "URL", "http://www.vendor.example/masterservice/consultasmaster.asmx", "C:\Ms\MisterChefNet\Misterchefnet.ini")
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
                 Me.UseDefaultCredentials = true
                 Me.useDefaultCredentialsSetExplicitly = false
