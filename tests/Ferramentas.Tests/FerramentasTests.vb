@@ -309,10 +309,11 @@ Public Class FerramentasTests
         Consulta("MASTERNET", "DELETE FROM [Versão Master]; DELETE FROM [Usuarios] WHERE [Login] = 'tecnico991'; " &
                  "INSERT INTO [Versão Master] ([Versao]) VALUES ('Versão 9.91'); " &
                  "INSERT INTO [Usuarios] ([Nome Funcionário], [Login], [Senha], [Empresa], [Tecnico]) VALUES ('TECNICO 991', 'tecnico991', 'segredo', 991, 1)")
-        File.AppendAllLines(Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Misterchefnet.ini"), {"[ConsultasMaster]", "URL=http://127.0.0.1:8731/consultasmaster.asmx"})
+        ' (a port of its own, as other test projects start the service on 8731)
+        File.AppendAllLines(Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Misterchefnet.ini"), {"[ConsultasMaster]", "URL=http://127.0.0.1:8736/consultasmaster.asmx"})
         ' the service's client as the program makes it at its start, from that setting
         Funcoes.GetField("OpenWeb").SetValue(Nothing, Activator.CreateInstance(Funcoes.GetField("OpenWeb").FieldType))
-        Dim servico = ConsultasMaster.Servico.Iniciar("http://127.0.0.1:8731/", "localhost", Path.Combine(Ambiente.Pasta, "emails"))
+        Dim servico = ConsultasMaster.Servico.Iniciar("http://127.0.0.1:8736/", "localhost", Path.Combine(Ambiente.Pasta, "emails"))
         Try
             Using tela = NovaTela()
                 Respondendo(Sub() Item(tela, "btnMenuVisitaMensalMaster").PerformClick())
