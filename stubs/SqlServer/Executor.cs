@@ -428,6 +428,8 @@ class Executor : IDisposable
             if (t == typeof(TimeSpan)) return v is TimeSpan ? v : TimeSpan.Parse(v.ToString());
             if (t == typeof(DateTime) && v is string ds) return DateTime.Parse(ds, System.Globalization.CultureInfo.InvariantCulture);
             if ((t == typeof(int) || t == typeof(long) || t == typeof(short) || t == typeof(byte)) && v is not string) v = Math.Truncate(Convert.ToDecimal(v));
+            // a blank string is 0 as an integer, as SQL Server converts it (CONVERT(int, '') = 0)
+            if ((t == typeof(int) || t == typeof(long) || t == typeof(short) || t == typeof(byte)) && v is string b0 && b0.Trim() == "") v = 0;
             return Convert.ChangeType(v, t, System.Globalization.CultureInfo.InvariantCulture);
         }
         catch (Exception x) when (x is FormatException or InvalidCastException or OverflowException)
