@@ -74,14 +74,107 @@ GO
 CREATE PROCEDURE [Saida_Entregador]
 @Pedido int = NULL,
 @Entregador varchar(100) = NULL,
-@Hora datetime = NULL
+@Hora datetime = NULL,
+@Tempo_Estimado int = NULL
 AS
--- unused: @Hora (the movement keeps the return's time only)
-UPDATE [Movimentação] SET [Nome Funcionário] = @Entregador, [Hora Retorno] = NULL WHERE [Nº Cupom Entrega] = @Pedido
+-- the time it left and the trip's estimate, when the caller sends them (the central's dispatch, 067)
+UPDATE [Movimentação] SET [Nome Funcionário] = @Entregador, [Hora Retorno] = NULL, [Horário Saída] = ISNULL(@Hora, [Horário Saída]), [Tempo Viagem] = ISNULL(@Tempo_Estimado, [Tempo Viagem]) WHERE [Nº Cupom Entrega] = @Pedido
 GO
 CREATE PROCEDURE [Entrada_Entregador]
 @Pedido int = NULL,
 @Hora datetime = NULL
 AS
 UPDATE [Movimentação] SET [Hora Retorno] = @Hora WHERE [Nº Cupom Entrega] = @Pedido
+GO
+CREATE PROCEDURE [Finaliza_Entrega]
+@Mesa int = NULL,
+@Data_Entrega datetime = NULL,
+@Retirada_Balcao bit = NULL,
+@Horario_Previsto datetime = NULL,
+@Cupom int = NULL,
+@Dinheiro money = NULL,
+@Cheque money = NULL,
+@Cartao money = NULL,
+@Ticket money = NULL,
+@Contra_Vale money = NULL,
+@Assinada money = NULL,
+@Cortesia money = NULL,
+@Troco_Dinheiro money = NULL,
+@Troco_Ticket money = NULL,
+@Repique bit = NULL,
+@Ja_Perguntou bit = NULL,
+@Loja_Pedido int = NULL,
+@Cupom_Central int = NULL
+AS
+-- the delivery of a table's items, with its payment by tender and the change to take
+UPDATE [Movimentação] SET [Data Entrega] = @Data_Entrega, [Retirada Balcão] = @Retirada_Balcao, [Horario Previsto] = @Horario_Previsto, [Nº Cupom Entrega] = @Cupom,
+ [Entrega Dinheiro] = @Dinheiro, [Entrega Cheque] = @Cheque, [Entrega Cartao] = @Cartao, [Entrega Ticket] = @Ticket, [Entrega Contra Vale] = @Contra_Vale,
+ [Entrega Assinada] = @Assinada, [Entrega Cortesia] = @Cortesia, [Entrega Troco Dinheiro] = @Troco_Dinheiro, [Entrega Troco Ticket] = @Troco_Ticket,
+ [Repique Entrega] = @Repique, [Ja Perguntou] = @Ja_Perguntou, [Loja Destino Pedido] = ISNULL(@Loja_Pedido, [Loja Destino Pedido]), [Nº Cupom Entrega central] = @Cupom_Central
+ WHERE [MESA] = @Mesa
+GO
+CREATE PROCEDURE [Entrega_Muda_Mesa]
+@Cupom int = NULL,
+@Mesa int = NULL
+AS
+-- a delivery order (its items and its account) moves to another table (-8888: out for delivery)
+UPDATE [Movimentação] SET [MESA] = @Mesa WHERE [Nº Cupom Entrega] = @Cupom
+UPDATE [Contas Fechadas] SET [Mesa] = @Mesa WHERE [Nº Cupom] = @Cupom
+GO
+-- the central's record of the items of an order it cancelled, for the store the order went to
+-- (067's capture pass reads it through the central web service and removes it when applied)
+CREATE TABLE [Pedidos Cancelados Central Entrega] (
+[Cupom] int NULL,
+[Loja Destino] int NULL,
+[Contador Inteiro] int NULL,
+[Motivo] varchar(255) NULL,
+[Operador] varchar(100) NULL,
+[Data/Hora Exclusao] datetime NULL
+)
+GO
+CREATE PROCEDURE [Seleciona_Produtos_Cancelamento_Conta_Central_Entrega]
+@Cupom int = NULL
+AS
+-- the items of a central order (its central cupom) already printed at their production points,
+-- for the cancellation slip each point gets when the central cancels the whole order
+SELECT [Nome Produto], [Quantidade], [Local Impressão] FROM [Movimentação] WHERE [Nº Cupom Entrega central] = @Cupom AND [Impresso] = 1
+GO
+-- a cancelled account (ClasseFuncoesGerais.NumeroCancelaConta), its arguments in the caller's order
+CREATE PROCEDURE [Contas_Inserir_Cancelamento]
+@Cupom int = NULL,
+@Mesa int = NULL,
+@Operador varchar(100) = NULL,
+@Periodo int = NULL,
+@Telefone varchar(100) = NULL,
+@Motivo varchar(255) = NULL,
+@Pessoas int = NULL,
+@Valor money = NULL,
+@Codigo_Cliente int = NULL,
+@Loja int = NULL,
+@Sequencia_Mesa int = NULL,
+@Data_Hora datetime = NULL,
+@Data_Caixa datetime = NULL,
+@Table_Local bit = NULL,
+@Caixa int = NULL,
+@Tipo_Pagamento varchar(100) = NULL,
+@Automatico bit = NULL,
+@COO int = NULL,
+@Setor varchar(100) = NULL,
+@Loja_Cliente int = NULL,
+@Nome_Cliente_Balcao varchar(255) = NULL,
+@Guid_Venda varchar(100) = NULL,
+@Numero_Serie_ECF varchar(100) = NULL,
+@Guid_NFe varchar(100) = NULL,
+@Chave_CFe varchar(100) = NULL,
+@Venda_SAT bit = NULL,
+@Chave_CFe_Cancelamento varchar(100) = NULL
+AS
+-- unused: @Periodo, @Telefone, @Pessoas, @Sequencia_Mesa, @Table_Local, @Caixa, @Tipo_Pagamento, @Automatico, @COO, @Setor, @Nome_Cliente_Balcao, @Guid_Venda, @Numero_Serie_ECF, @Guid_NFe, @Chave_CFe, @Venda_SAT, @Chave_CFe_Cancelamento (the table keeps no column for them)
+INSERT INTO [Contas Canceladas] ([Nº Cupom], [Mesa], [Operador], [Motivo], [Valor], [Código Cliente], [Loja Cliente], [Loja], [Data/Hora Cancelamento], [Data Caixa]) VALUES (@Cupom, @Mesa, @Operador, @Motivo, @Valor, @Codigo_Cliente, @Loja_Cliente, @Loja, @Data_Hora, @Data_Caixa)
+GO
+-- the register's opening still open (no closing), the latest first: its time, period, operator,
+-- change fund and register (067's cash check; the other programs' register screens)
+CREATE PROCEDURE [Fita_Caixa_Seleciona_Dados_Abertura]
+AS
+SELECT TOP 1 [Data/Hora Abertura], [Período Abertura], [Operador Abertura], [Troco], [Nº Caixa] FROM [Abertura Caixa] WHERE [Data/Hora Fechamento] IS NULL ORDER BY [Data/Hora Abertura] DESC
 GO

@@ -135,8 +135,19 @@ class Tradutor : TSqlFragmentVisitor
     public override void Visit(QuerySpecification q)
     {
         for (int i = 0; i < q.SelectElements.Count; i++)
-            if (q.SelectElements[i] is SelectScalarExpression s && s.ColumnName == null && s.Expression is not ColumnReferenceExpression)
+            if (q.SelectElements[i] is SelectScalarExpression { ColumnName: null, Expression: ParenthesisExpression { Expression: ColumnReferenceExpression c } } sp)
+                // SQL Server names a column in parentheses, e.g. TOP 1(C.[Nº Cupom]), after the column
+                Regra(sp, () => T(sp.Expression) + " AS " + Q(c.MultiPartIdentifier.Identifiers[^1].Value));
+            else if (q.SelectElements[i] is SelectScalarExpression s && s.ColumnName == null && s.Expression is not ColumnReferenceExpression)
             {
+                // a column in parentheses (DISTINCT(P.[Cupom])) keeps the column's name, as SQL Server names it
+                var dentro = s.Expression;
+                while (dentro is ParenthesisExpression pe) dentro = pe.Expression;
+                if (dentro is ColumnReferenceExpression cr && cr.MultiPartIdentifier != null)
+                {
+                    Regra(s, () => T(s.Expression) + " AS " + Q(cr.MultiPartIdentifier.Identifiers[^1].Value));
+                    continue;
+                }
                 int n = i; Forcar("__sem_nome" + n, s.Expression);
                 Regra(s, () => T(s.Expression) + " AS " + Q("__sem_nome" + n));
             }
@@ -244,6 +255,10 @@ class Tradutor : TSqlFragmentVisitor
     {
         if (valor is StringLiteral s && s.Value.Trim() is var x && (x.Equals("true", StringComparison.OrdinalIgnoreCase) || x.Equals("false", StringComparison.OrdinalIgnoreCase)))
             Regra(s, () => tipoColuna() is "tinyint(1)" or "bit(1)" ? (x.Equals("true", StringComparison.OrdinalIgnoreCase) ? "1" : "0") : L(s.Value));
+        // an empty (or blank) string written to an integer, float or money column (DECIMAL(19,4), DECIMAL(10,4)
+        // here) is 0, as SQL Server converts it; decimal and numeric refuse it there too
+        else if (valor is StringLiteral v && v.Value.Trim() == "")
+            Regra(v, () => tipoColuna().ToLowerInvariant() is var t && (t.Contains("int") || t.StartsWith("double") || t.StartsWith("float") || t is "decimal(19,4)" or "decimal(10,4)") ? "0" : L(v.Value));
     }
 
     // ---------- expressions ----------

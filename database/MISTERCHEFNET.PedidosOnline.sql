@@ -1,0 +1,4 @@
+-- Procedures the online orders (068 PedidosOnline, through 062 GardaNex) and 012's delivery
+-- functions call that the schema lacked: closing a delivery order and moving its lines to another
+-- table number. 068 binds the parameters by name (these names); 012's positional calls
+-- (FechaPedidoDelivery, CupomDeliveryUpdate) pass them in this order.

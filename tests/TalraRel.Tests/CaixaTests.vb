@@ -1,0 +1,150 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The register (J-054-83..88): opened with a float, a cash drop, closed; its rows in [Abertura
+''' Caixa], [Sangrias] and [Fechamento de Caixa].
+''' </summary>
+Public Class CaixaTests
+    Implements IDisposable
+
+    Public Sub New()
+        Ambiente.Prepara()
+        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"}))
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Licenca_Office = True
+        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
+        Config.CaixaNumero = "9"
+        Config.ConfigUsuarioNome = "ADMINISTRADOR"
+        Config.ConfigUsuarioNomeProvisorio = "ADMINISTRADOR"
+        Limpa()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Licenca_Office = False
+        Config.CaixaNumero = "1"
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Abertura Controle]; DELETE FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Nº Cupons Zerados] WHERE [Nº Caixa] = 9; DELETE FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA'")
+    End Sub
+
+    ' J-054-83: the register opens with the float typed on its screen
+    <Fact>
+    Public Sub AberturaGravaTroco()
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each tela In Application.OpenForms.OfType(Of FRM_Abertura_Caixa)().Where(Function(f) f.Visible).ToList()
+                                         relogio.Stop()
+                                         tela.txtTroco.Text = "150,00"
+                                         tela.FinalizaAbertura(True)
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Dim aberto As Boolean
+        Dim mensagens = Respondendo(Sub() aberto = TelaAbreCaixa())
+        relogio.Dispose()
+        Assert.True(aberto, String.Join(" / ", mensagens))
+        Dim linhas = Ambiente.Consulta("SELECT [Troco], [Operador Abertura] FROM [Abertura Caixa] WHERE [Nº Caixa] = 9")
+        Assert.Equal(1, linhas.Rows.Count)
+        Assert.Equal(150D, CDec(linhas.Rows(0)("Troco")))
+    End Sub
+
+    ' the opening refuses a blank float with its own message and writes nothing
+    <Fact>
+    Public Sub AberturaSemTrocoRecusada()
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each tela In Application.OpenForms.OfType(Of FRM_Abertura_Caixa)().Where(Function(f) f.Visible).ToList()
+                                         relogio.Stop()
+                                         tela.txtTroco.Text = ""
+                                         tela.FinalizaAbertura(True)
+                                         tela.Close()
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Dim aberto As Boolean = True
+        Dim mensagens = Respondendo(Sub() aberto = TelaAbreCaixa())
+        relogio.Dispose()
+        Assert.False(aberto)
+        Assert.Contains(mensagens, Function(m) m.Contains("coloque o valor do troco"))
+        Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Abertura Caixa] WHERE [Nº Caixa] = 9").Rows.Count)
+    End Sub
+
+    ' J-054-85: a cash drop asks its reason and is recorded as the register's payment "SANGRIA DINHEIRO"
+    <Fact>
+    Public Sub SangriaGravaComMotivo()
+        Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE CAIXA', '1', 9)")
+        Config.ConfigUsuarioNomeProvisorio = "TESTE CAIXA"
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each tela In Application.OpenForms.OfType(Of FRM_Motivo_Padrao)().Where(Function(f) f.Visible).ToList()
+                                         relogio.Stop()
+                                         CType(Membro(tela, "txtMotivo"), Control).Text = "TESTE SANGRIA"
+                                         GetType(FRM_Motivo_Padrao).GetMethod("EnterInput", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, Nothing)
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Dim feita As Boolean
+        Dim mensagens = Respondendo(Sub() feita = CaixaRealizaSangria(Config.ConexaoDadosLocal, Config.ConexaoDados, "40,00", "Balcão", True, "DINHEIRO", False, ""))
+        relogio.Dispose()
+        Assert.True(feita, String.Join(" / ", mensagens))
+        Dim linhas = Ambiente.Consulta("SELECT [Valor Líquido] FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA' AND [Tipo Pagamento] = 'SANGRIA DINHEIRO'")
+        Assert.Equal(1, linhas.Rows.Count)
+        Assert.Equal(40D, CDec(linhas.Rows(0)(0)))
+    End Sub
+
+    ' J-054-84: the closing records the register's closing, finalised, and closes its opening
+    <Fact>
+    Public Sub FechamentoGravaEFinaliza()
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 120, 'TESTE CAIXA', 1, 9, '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        ' the folder the installation leaves for the closing tapes
+        IO.Directory.CreateDirectory("C:/Ms/MisterChefNet/PDV/Dados/Fechamentos/Impressos")
+        Dim tela As New FRM_Fechamento_Caixa_New
+        Dim fechado As Boolean
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     If Not tela.Visible Then Return
+                                     relogio.Stop()
+                                     fechado = tela.finaliza(True, False)
+                                     tela.Close()
+                                 End Sub
+        relogio.Start()
+        Dim mensagens = Respondendo(Sub() tela.ShowDialog())
+        relogio.Dispose()
+        Assert.True(fechado, String.Join(" / ", mensagens))
+        Dim fechamento = Ambiente.Consulta("SELECT [Nº Fechamento], [Finalizado], [Troco] FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9")
+        Assert.Equal(1, fechamento.Rows.Count)
+        Assert.True(CBool(fechamento.Rows(0)("Finalizado")))
+        Assert.Equal(120D, CDec(fechamento.Rows(0)("Troco")))
+        Dim abertura = Ambiente.Consulta("SELECT [Nº Fechamento] FROM [Abertura Caixa] WHERE [Nº Caixa] = 9 AND [Data/Hora Fechamento] IS NOT NULL")
+        Assert.Equal(CInt(fechamento.Rows(0)("Nº Fechamento")), CInt(abertura.Rows(0)(0)))
+    End Sub
+
+    ' runs acao, answering each message box with its default button (the screens stay open)
+    Private Shared Function Respondendo(ByVal acao As Action) As List(Of String)
+        Dim textos As New List(Of String)
+        Dim fechador As New Timer With {.Interval = 300}
+        AddHandler fechador.Tick, Sub()
+                                      For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                          textos.Add(String.Join("|", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
+                                          ' the default button, as Enter answers it
+                                          If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.Close()
+                                      Next
+                                  End Sub
+        fechador.Start()
+        Try
+            acao()
+        Finally
+            fechador.Dispose()
+        End Try
+        Return textos
+    End Function
+
+    Private Shared Function Membro(ByVal o As Object, ByVal nome As String) As Object
+        Return o.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
+    End Function
+
+End Class
