@@ -301,7 +301,66 @@ Public Class FerramentasTests
         End Using
     End Sub
 
+    ' J-019-13: Suporte › Visita Mensal Master opens the technician's login through the
+    ' consultasmaster service (the address misterchefnet.ini gives): it shows the support
+    ' database's version, and a password that database's user does not have is refused
+    <Fact>
+    Public Sub VisitaMensalRecusaSenhaErrada()
+        Consulta("MASTERNET", "DELETE FROM [Versão Master]; DELETE FROM [Usuarios] WHERE [Login] = 'tecnico991'; " &
+                 "INSERT INTO [Versão Master] ([Versao]) VALUES ('Versão 9.91'); " &
+                 "INSERT INTO [Usuarios] ([Nome Funcionário], [Login], [Senha], [Empresa], [Tecnico]) VALUES ('TECNICO 991', 'tecnico991', 'segredo', 991, 1)")
+        ' (a port of its own, as other test projects start the service on 8731)
+        File.AppendAllLines(Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Misterchefnet.ini"), {"[ConsultasMaster]", "URL=http://127.0.0.1:8736/consultasmaster.asmx"})
+        ' the service's client as the program makes it at its start, from that setting
+        Funcoes.GetField("OpenWeb").SetValue(Nothing, Activator.CreateInstance(Funcoes.GetField("OpenWeb").FieldType))
+        Dim servico = ConsultasMaster.Servico.Iniciar("http://127.0.0.1:8736/", "localhost", Path.Combine(Ambiente.Pasta, "emails"))
+        Try
+            Using tela = NovaTela()
+                Respondendo(Sub() Item(tela, "btnMenuVisitaMensalMaster").PerformClick())
+                Using login = Application.OpenForms.OfType(Of FRM_Password_TELSAREX)().Single()
+                    Assert.Equal("Versão 9.91", Campo(Of Control)(login, "lblRodaPe").Text)
+                    Campo(Of Control)(login, "txtUsuario").Text = "tecnico991"
+                    Campo(Of Control)(login, "txtSenha").Text = "outra"
+                    Dim mensagens = Respondendo(Sub() Campo(Of Button)(login, "btnOK").PerformClick())
+                    Assert.Contains(mensagens, Function(m) m.Contains("Acesso negado"))
+                    login.Close()
+                End Using
+            End Using
+        Finally
+            servico.Stop()
+            Consulta("MASTERNET", "DELETE FROM [Usuarios] WHERE [Login] = 'tecnico991'; DELETE FROM [Versão Master]")
+        End Try
+    End Sub
+
+    ' J-019-1: Manutenção › Desatachar detaches the database (here a name of the tests' own, so
+    ' that no database in use is touched) and keeps a copy of its files in Dados\Backup\<time>
+    <Fact>
+    Public Sub DesatacharGuardaCopiaDosArquivos()
+        Dim dados = Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Dados")
+        Directory.CreateDirectory(dados)
+        File.WriteAllText(Path.Combine(dados, "MISTERCHEFNET.MDF"), "dados 991")
+        File.WriteAllText(Path.Combine(dados, "MISTERCHEFNET_log.LDF"), "log 991")
+        If Directory.Exists(Path.Combine(dados, "Backup")) Then Directory.Delete(Path.Combine(dados, "Backup"), True)
+        Dim banco = Config.dtBaseMDB
+        Config.dtBaseMDB = "FERRAMENTASTESTE"
+        Try
+            Using tela = NovaTela()
+                Dim mensagens = Respondendo(Sub() Item(tela, "btnMenuSQLDesatacha").PerformClick())
+                Assert.Contains(mensagens, Function(m) m.Contains("DESATACHADOS com sucesso"))
+            End Using
+            Dim copia = Directory.GetDirectories(Path.Combine(dados, "Backup")).Single()
+            Assert.Equal("dados 991", File.ReadAllText(Path.Combine(copia, "MISTERCHEFNET.MDF")))
+            Assert.Equal("log 991", File.ReadAllText(Path.Combine(copia, "MISTERCHEFNET_log.LDF")))
+        Finally
+            Config.dtBaseMDB = banco
+        End Try
+    End Sub
+
     ' ---------- helpers ----------
+
+    Private Shared Function Campo(Of T)(ByVal tela As Form, ByVal nome As String) As T
+        Return CType(tela.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(tela), T)
+    End Function
 
     ' the main window as its constructor leaves it after the licence check: its designer only
     Private Shared Function NovaTela() As Frm_Ferramentas
