@@ -131,5 +131,42 @@ namespace PedidosOnline.Tests
                 Assert.Empty(Servidor.Conectados);
             }
         }
+
+        // J-062-2 with J-068-1: the hub asks the menu changed since a moment; the product changed since is sent
+        [Fact]
+        public void ObterCardapio_ProdutosAlteradosDesdeAData()
+        {
+            Ambiente.Prepara("[PedidoOnline]", "URLServidor=" + Url);
+            var desde = DateTime.Now.AddMinutes(-1);
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = @p0", Produto);
+            Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Preço Venda], [Subgrupo], [Data Atualização]) VALUES (@p0, 1, 'PIZZA ONLINE', 30, 'PIZZAS', @p1)", Produto, DateTime.Now);
+            try
+            {
+                using (Servidor.Iniciar(Url))
+                {
+                    var servico = Activator.CreateInstance(Assembly.Load("GardaNex").GetType("GardaNex.MisterchefPedidosOnline"), true);
+                    Chama(servico, "configuracaoInicialMisterchef");
+                    Config.Licenca_PedidoOnline = true;
+                    Config.ConfigLicenca = "PEDONL0001";
+                    Config.CaixaNumero = "1";
+                    Assert.NotNull(Chama(servico, "configurarSignalR"));
+
+                    var requestID = Guid.NewGuid();
+                    Servidor.Enviar("ObterCardapio", requestID, desde).Wait();
+
+                    Callback callback;
+                    Assert.True(Servidor.Callbacks.TryTake(out callback, 60000));
+                    Assert.Equal("CadastroService.svc/ObterCardapioCompleted", callback.Servico);
+                    var input = (JObject)JObject.Parse(callback.Json)["input"];
+                    Assert.Equal(requestID, (Guid)input["RequestID"]);
+                    var produto = Assert.Single(input["Produtos"], a => (string)a["Codigo"] == Produto.ToString());
+                    Assert.Equal(30m, (decimal)produto["PrecoVenda"]);
+                }
+            }
+            finally
+            {
+                Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = @p0", Produto);
+            }
+        }
     }
 }
