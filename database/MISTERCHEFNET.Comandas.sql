@@ -86,41 +86,6 @@ CREATE PROCEDURE [Entrada_Entregador]
 AS
 UPDATE [Movimentação] SET [Hora Retorno] = @Hora WHERE [Nº Cupom Entrega] = @Pedido
 GO
-CREATE PROCEDURE [Finaliza_Entrega]
-@Mesa int = NULL,
-@Data_Entrega datetime = NULL,
-@Retirada_Balcao bit = NULL,
-@Horario_Previsto datetime = NULL,
-@Cupom int = NULL,
-@Dinheiro money = NULL,
-@Cheque money = NULL,
-@Cartao money = NULL,
-@Ticket money = NULL,
-@Contra_Vale money = NULL,
-@Assinada money = NULL,
-@Cortesia money = NULL,
-@Troco_Dinheiro money = NULL,
-@Troco_Ticket money = NULL,
-@Repique bit = NULL,
-@Ja_Perguntou bit = NULL,
-@Loja_Pedido int = NULL,
-@Cupom_Central int = NULL
-AS
--- the delivery of a table's items, with its payment by tender and the change to take
-UPDATE [Movimentação] SET [Data Entrega] = @Data_Entrega, [Retirada Balcão] = @Retirada_Balcao, [Horario Previsto] = @Horario_Previsto, [Nº Cupom Entrega] = @Cupom,
- [Entrega Dinheiro] = @Dinheiro, [Entrega Cheque] = @Cheque, [Entrega Cartao] = @Cartao, [Entrega Ticket] = @Ticket, [Entrega Contra Vale] = @Contra_Vale,
- [Entrega Assinada] = @Assinada, [Entrega Cortesia] = @Cortesia, [Entrega Troco Dinheiro] = @Troco_Dinheiro, [Entrega Troco Ticket] = @Troco_Ticket,
- [Repique Entrega] = @Repique, [Ja Perguntou] = @Ja_Perguntou, [Loja Destino Pedido] = ISNULL(@Loja_Pedido, [Loja Destino Pedido]), [Nº Cupom Entrega central] = @Cupom_Central
- WHERE [MESA] = @Mesa
-GO
-CREATE PROCEDURE [Entrega_Muda_Mesa]
-@Cupom int = NULL,
-@Mesa int = NULL
-AS
--- a delivery order (its items and its account) moves to another table (-8888: out for delivery)
-UPDATE [Movimentação] SET [MESA] = @Mesa WHERE [Nº Cupom Entrega] = @Cupom
-UPDATE [Contas Fechadas] SET [Mesa] = @Mesa WHERE [Nº Cupom] = @Cupom
-GO
 -- the central's record of the items of an order it cancelled, for the store the order went to
 -- (067's capture pass reads it through the central web service and removes it when applied)
 CREATE TABLE [Pedidos Cancelados Central Entrega] (
