@@ -10,9 +10,17 @@ Imports Xunit
 ''' menu bar.
 ''' </summary>
 Public Class InicioTests
+    Implements IDisposable
+
+    ' the licence flag and the register as the tests found them
+    Private ReadOnly guardados As Object() = {Licenca_Office, Config.CaixaNumero, Config.TerminalNumero}
 
     Public Sub New()
         Ambiente.Prepara()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Licenca_Office = guardados(0) : Config.CaixaNumero = guardados(1) : Config.TerminalNumero = guardados(2)
     End Sub
 
     ' J-054-2: a licence record that is not this machine's is refused before any flag is set
@@ -81,6 +89,9 @@ Public Class InicioTests
             Assert.Equal({"Cadastros", "Vendas", "Relatorios", "Financeiro", "Produtos", "Manutenção"}, menus.Take(6))
             Assert.Equal("Operador: ADMINISTRADOR", CType(Membro(principal, "lblRodaPe"), Control).Text)
         Finally
+            ' its seat check timer (made outside the form's components) would tick on in later
+            ' tests' message loops and end the process (usuarioConectado's End)
+            CType(Membro(principal, "Timer1"), Timer).Dispose()
             principal.Dispose()
         End Try
     End Sub

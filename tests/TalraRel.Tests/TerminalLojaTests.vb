@@ -8,6 +8,13 @@ Imports Xunit
 Public Class TerminalLojaTests
     Implements IDisposable
 
+    ' what the tests change, as they found it: the module's Licenca_ flags, the seat, the store and
+    ' the [terminal server] rows
+    Private ReadOnly licencas As Dictionary(Of Reflection.FieldInfo, Object) = GetType(FuncoesDados).GetFields().Where(Function(f) f.Name.StartsWith("Licenca_")).ToDictionary(Function(f) f, Function(f) f.GetValue(Nothing))
+    Private ReadOnly guardados As Object() = {Config.msMODO_SISTEMA, Config.TemWEB, ped, Config.CaixaNumero, Config.TerminalNumero, Config.ConfigUsuarioCodigo, ConfigPcExpGUID,
+                                              ComCLS.TerminalOffLine, ComCLS.ConfigLojaPadrao, ComCLS.ConfigLoja, ComCLS.ConfigLojaPadraoTexto}
+    Private ReadOnly terminais As DataTable = Ambiente.Consulta("SELECT * FROM [terminal server]")
+
     Public Sub New()
         Ambiente.Prepara()
         Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"}))
@@ -24,12 +31,28 @@ Public Class TerminalLojaTests
         Ambiente.Consulta("DELETE FROM [terminal server]")
     End Sub
 
-    ' the seat's modules and the store go back as the other tests expect them
+    ' the seat's modules, the seat and the store go back as they were found: a terminal-server
+    ' licence with a seat another test's screen checks ends the process (acessoControle's End)
     Public Sub Dispose() Implements IDisposable.Dispose
-        Licenca_Office = False
-        Licenca_BalcaoECF = False
-        ComCLS.ConfigLojaPadrao = "1"
-        ComCLS.ConfigLoja = "1"
+        For Each l In licencas
+            l.Key.SetValue(Nothing, l.Value)
+        Next
+        Config.msMODO_SISTEMA = guardados(0) : Config.TemWEB = guardados(1) : ped = guardados(2)
+        Config.CaixaNumero = guardados(3) : Config.TerminalNumero = guardados(4) : Config.ConfigUsuarioCodigo = guardados(5) : ConfigPcExpGUID = guardados(6)
+        ComCLS.TerminalOffLine = guardados(7) : ComCLS.ConfigLojaPadrao = guardados(8) : ComCLS.ConfigLoja = guardados(9) : ComCLS.ConfigLojaPadraoTexto = guardados(10)
+        Ambiente.Consulta("DELETE FROM [terminal server]")
+        Dim colunas = terminais.Columns.Cast(Of DataColumn)()
+        Using cn As New SqlClient.SqlConnection(Config.ConexaoMDB)
+            cn.Open()
+            For Each linha As DataRow In terminais.Rows
+                Using cmd As New SqlClient.SqlCommand("INSERT INTO [terminal server] (" & String.Join(", ", colunas.Select(Function(c) "[" & c.ColumnName & "]")) & ") VALUES (" & String.Join(", ", colunas.Select(Function(c) "@p" & c.Ordinal)) & ")", cn)
+                    For Each c In colunas
+                        cmd.Parameters.AddWithValue("@p" & c.Ordinal, linha(c))
+                    Next
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
     End Sub
 
     ' J-054-3: the Windows user's seat is found, taken with a new GUID with its modules, and released
