@@ -140,4 +140,30 @@ Public Class TerminaisTests
             Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'TRANSFERÊNCIA')")
         End Try
     End Sub
+    ' J-028-5: after the order, the terminal asks for the table's bill check and is sent the table's total
+    <Fact>
+    Public Sub ConferenciaEnviaConsumoAoTerminal()
+        Dim comCls = Inicia()
+        comCls.ComPrint = False
+        Const Destino As Integer = 9242
+        Dim cripto As New ClasseSegurancaInterna
+        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & cripto.CriptografaMisterChef("4660", True) & "' WHERE [Código Funcionário] = 1")
+        Ambiente.Consulta("DELETE FROM [Coletores] WHERE [Coletor] = '" & Terminal & "'")
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (" & Mesa & ", " & Destino & ")")
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+                          "VALUES (" & Produto & ", 'CHOPP RF', 9.5, 1, 0, 'F', 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+        Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'TRANSFERÊNCIA')")
+        Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Incluir], [Gravar], [Excluir], [Visualizar]) VALUES (1, 1, 'PDV', 'LANÇAMENTO', 1, 1, 1, 1), (1, 1, 'PDV', 'TRANSFERÊNCIA', 1, 1, 1, 1)")
+        Try
+            Dim log = Terminal_("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2", "83 " & Terminal & " " & Mesa)
+            Dim conferencia = log.Substring(log.IndexOf("funcao 83"))
+            Assert.True(conferencia.Contains("MESA:" & Mesa) AndAlso conferencia.Contains("Total:19,00"), log)
+        Finally
+            Ambiente.Consulta("DELETE FROM [Coletores] WHERE [Coletor] = '" & Terminal & "'")
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (" & Mesa & ", " & Destino & ")")
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+            Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'TRANSFERÊNCIA')")
+        End Try
+    End Sub
 End Class
