@@ -166,4 +166,31 @@ Public Class TerminaisTests
             Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'TRANSFERÊNCIA')")
         End Try
     End Sub
+    ' J-028-4: after the order, the terminal sends a cancellation of the item for the table (its
+    ' cancellation slip goes to the item's production point) and is told it was sent
+    <Fact>
+    Public Sub CancelamentoEnviadoPeloTerminal()
+        Dim comCls = Inicia()
+        comCls.ComPrint = False
+        Const Destino As Integer = 9242
+        Dim cripto As New ClasseSegurancaInterna
+        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & cripto.CriptografaMisterChef("4660", True) & "' WHERE [Código Funcionário] = 1")
+        Ambiente.Consulta("DELETE FROM [Coletores] WHERE [Coletor] = '" & Terminal & "'")
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (" & Mesa & ", " & Destino & ")")
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+                          "VALUES (" & Produto & ", 'CHOPP RF', 9.5, 1, 0, 'F', 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+        Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'TRANSFERÊNCIA')")
+        Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Incluir], [Gravar], [Excluir], [Visualizar]) VALUES (1, 1, 'PDV', 'LANÇAMENTO', 1, 1, 1, 1), (1, 1, 'PDV', 'TRANSFERÊNCIA', 1, 1, 1, 1)")
+        Try
+            Dim log = Terminal_("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2", "65 " & Terminal & " " & Mesa & " 0 " & Produto & ":2")
+            Dim cancelamento = log.Substring(log.IndexOf("funcao 65"))
+            Assert.True(cancelamento.Contains("Cancel enviado !MESA:" & Mesa), log)
+        Finally
+            Ambiente.Consulta("DELETE FROM [Coletores] WHERE [Coletor] = '" & Terminal & "'")
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (" & Mesa & ", " & Destino & ")")
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+            Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'TRANSFERÊNCIA')")
+        End Try
+    End Sub
 End Class
