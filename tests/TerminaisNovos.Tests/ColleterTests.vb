@@ -118,4 +118,21 @@ Public Class ColleterTests
             tela.Dispose()
         End Try
     End Sub
+
+    ' J-073-6: F3 with a table typed is its bill check: the terminal is shown the table's first item
+    <Fact>
+    Public Sub ConferenciaMostraItemDaMesa()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço]) VALUES " &
+                          "(" & Mesa & ", 1, '" & Produto & "', 'REFRIGERANTE MT', 2, 6.5, 1, 1)")
+        Dim tela = Host()
+        Try
+            Dim log = Teclas(tela, "1 2 BOOT", "1 5 " & Mesa)
+            Dim conferencia = log.Substring(log.LastIndexOf("T1 ->"))
+            Assert.True(conferencia.Contains("REFRIGERANTE MT"), log)
+        Finally
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        End Try
+    End Sub
 End Class
