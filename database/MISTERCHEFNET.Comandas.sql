@@ -178,3 +178,9 @@ CREATE PROCEDURE [Fita_Caixa_Seleciona_Dados_Abertura]
 AS
 SELECT TOP 1 [Data/Hora Abertura], [Período Abertura], [Operador Abertura], [Troco], [Nº Caixa] FROM [Abertura Caixa] WHERE [Data/Hora Fechamento] IS NULL ORDER BY [Data/Hora Abertura] DESC
 GO
+-- when the table's first item was ordered (the bill's first order and time at the table)
+CREATE PROCEDURE [Fechamento_Conta_Seleciona_Primeiro_Pedido]
+@Mesa int = NULL
+AS
+SELECT MIN([Data/Hora]) AS [Primeiro Pedido] FROM [Movimentação] WHERE [MESA] = @Mesa
+GO

@@ -14178,8 +14178,9 @@ AS
 SELECT * FROM [Movimentação]
 GO
 CREATE PROCEDURE [Vendas_Seleciona_Mesa_Agrupada]
+@Mesa int = NULL
 AS
-SELECT * FROM [Movimentação]
+SELECT [Mesa Agrupada] FROM [Mesas Agrupadas] WHERE [Mesa Principal] = @Mesa
 GO
 CREATE PROCEDURE [Vendas_Seleciona_Ultimo_Atendente]
 @MESA int = NULL,

@@ -135,4 +135,24 @@ Public Class ColleterTests
             Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
         End Try
     End Sub
+
+    ' J-073-4: F1 with a table typed closes its account with the number of people typed next
+    <Fact>
+    Public Sub F1FechaContaDaMesa()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço], [Data/Hora]) VALUES " &
+                          "(" & Mesa & ", 1, '" & Produto & "', 'REFRIGERANTE MT', 2, 6.5, 1, 1, GETDATE())")
+        Dim tela = Host()
+        Try
+            Dim log = Teclas(tela, "1 2 BOOT", "1 3 " & Mesa, "1 0 2")
+            Dim conta = Ambiente.Consulta("SELECT [Nº Pessoas] FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+            Assert.True(conta.Rows.Count = 1, log)
+            Assert.Equal(2, CInt(conta.Rows(0)(0)))
+        Finally
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+        End Try
+    End Sub
 End Class
