@@ -11691,8 +11691,9 @@ AS
 SELECT * FROM [Movimentação]
 GO
 CREATE PROCEDURE [Movimentacao_Seleciona_Agrupada_Principal]
+@Mesa int = NULL
 AS
-SELECT * FROM [Movimentação]
+SELECT [Mesa Principal] FROM [Mesas Agrupadas] WHERE [Mesa Agrupada] = @Mesa
 GO
 CREATE PROCEDURE [Movimentacao_Seleciona_Cancela_F8_ECFR]
 @arzMesa decimal(18,4) = NULL,

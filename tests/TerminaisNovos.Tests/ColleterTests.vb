@@ -155,4 +155,26 @@ Public Class ColleterTests
             Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
         End Try
     End Sub
+
+    ' J-073-5: F2 with a table typed transfers it: its items move to the table typed next
+    <Fact>
+    Public Sub F2TransfereMesa()
+        Const Destino As Integer = 9252
+        Dim cripto As New ClasseSegurancaInterna
+        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & cripto.CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (" & Mesa & ", " & Destino & ")")
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço], [Data/Hora]) VALUES " &
+                          "(" & Mesa & ", 1, '" & Produto & "', 'REFRIGERANTE MT', 2, 6.5, 1, 1, GETDATE())")
+        Dim tela = Host()
+        Try
+            ' the terminal's transfer is allowed in Terminais.ini, as the settings program writes it
+            File.WriteAllLines(Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Terminais.ini"), {"[OPERACOES TERMINAL 1]", "Transferencia=1"})
+            Dim log = Teclas(tela, "1 2 BOOT", "1 4 " & Mesa, "1 0 " & Destino, "1 0 1", "1 0 4321")
+            Assert.True(Ambiente.Consulta("SELECT * FROM [Movimentação] WHERE [Mesa] = " & Destino).Rows.Count = 1, log)
+            Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Movimentação] WHERE [Mesa] = " & Mesa).Rows.Count)
+        Finally
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (" & Mesa & ", " & Destino & ")")
+        End Try
+    End Sub
 End Class
