@@ -154,6 +154,30 @@ Public Class ComandasTests
         End Try
     End Sub
 
+    ' J-001-6: a handheld asks for a table's bill: the account is closed with the people it sends
+    ' (lines: terminal, sector, sale type, table, people, people for the account, consumption, ...)
+    <Fact>
+    Public Sub ContaFechaAMesa()
+        Configura()
+        Dim comCls = CType(Modulo.GetField("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
+        comCls.ComPrint = False
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço], [Data/Hora], [descontoSocioTorcedor], [Valor Desconto]) VALUES " &
+                          "(" & Mesa & ", 1, '101', 'CHOPP 300ML', 2, 8.5, 1, 1, GETDATE(), 0, 0)")
+        Try
+            Dim resposta As String = ""
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() resposta = Solicita("Conta7.txt", "7" & vbCrLf & "1" & vbCrLf & "MESA" & vbCrLf & Mesa & vbCrLf & "2" & vbCrLf & "2" & vbCrLf & "0" & vbCrLf & "0" & vbCrLf & "" & vbCrLf & "False" & vbCrLf & "0"))
+            Assert.True(resposta.StartsWith("1"), resposta & " | " & String.Join(" | ", mensagens))
+            Dim conta = Ambiente.Consulta("SELECT [Nº Pessoas] FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+            Assert.Equal(1, conta.Rows.Count)
+            Assert.Equal(2, CInt(conta.Rows(0)(0)))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+        End Try
+    End Sub
+
     ' the settings the program reads at Load (ConfiguracaoMrCHEF), through its own ComCLS
     Private Shared Sub Configura()
         Dim comCls = CType(Modulo.GetField("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
