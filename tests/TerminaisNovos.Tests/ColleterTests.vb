@@ -177,4 +177,19 @@ Public Class ColleterTests
             Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (" & Mesa & ", " & Destino & ")")
         End Try
     End Sub
+
+    ' J-073-1: the Colleter hub is driven from start to close: a terminal's start is answered with
+    ' the table prompt, and shutting the terminals closes the hub's port
+    <Fact>
+    Public Sub HubColleterIniciadoEFechado()
+        Dim tela = Host()
+        Try
+            Dim log = Teclas(tela, "1 2 BOOT")
+            Assert.Contains("T1 <- MESA:", log)
+            Modulo.GetMethod("EncerraTerminais").Invoke(Nothing, {1S, Lista(tela)})
+            Assert.Contains("hub COM0 fechado", File.ReadAllText(Path.Combine(Ambiente.Pasta, "Tedhubvb.log")))
+        Finally
+            tela.Dispose()
+        End Try
+    End Sub
 End Class
