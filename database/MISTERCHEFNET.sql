@@ -14032,6 +14032,7 @@ CREATE PROCEDURE [Vendas_Deleta_Produto_Movimentacao]
 @Encerrado bit = NULL,
 @EspecialDelete bit = NULL
 AS
+-- unused: @Encerrado, @EspecialDelete (the caller's mode and special-sale flag; the item goes by its table and item counter)
 DELETE FROM [Movimentação] WHERE [MESA] = @arzMesa AND [Contador Inteiros] = @Contador
 GO
 CREATE PROCEDURE [Vendas_Especiais_Insert]
