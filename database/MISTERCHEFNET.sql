@@ -1,6 +1,8 @@
 CREATE TABLE [Abertura Caixa] (
 [Data/Hora Abertura] datetime NULL,
+[Saldo Atual] decimal(18,4) NULL,
 [Troco] decimal(18,4) NULL,
+[Saldo Abertura] decimal(18,4) NULL,
 [Operador Abertura] varchar(100) NULL,
 [Período Abertura] varchar(100) NULL,
 [Nº Caixa] int NULL,
@@ -385,7 +387,7 @@ CREATE TABLE [Cadastro Ruas] (
 [NOME_RUA] varchar(100) NULL,
 [Observação] varchar(255) NULL,
 [Operador] varchar(100) NULL,
-[TIPO] int NULL,
+[TIPO] varchar(100) NULL,
 [Taxa de Entrega] decimal(18,4) NULL,
 [UF] varchar(2) NULL,
 [IBGE Cidade] varchar(100) NULL,
@@ -587,6 +589,9 @@ CREATE TABLE [Cartões Ocorrencias] (
 )
 GO
 CREATE TABLE [Cartões Ocorrencias Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL
 )
 GO
@@ -604,6 +609,8 @@ CREATE TABLE [Cartões Pagos] (
 )
 GO
 CREATE TABLE [Cartões Pagos Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Nº Caixa] int NULL,
 [Data Caixa] datetime NULL,
 [Cartão] decimal(18,4) NULL,
@@ -835,6 +842,8 @@ CREATE TABLE [ComboSubgrupo] (
 )
 GO
 CREATE TABLE [CombosVendidos local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
 [ID] uniqueidentifier NOT NULL,
 [ControleCombo] int NULL,
 [NSU] int NULL DEFAULT 0,
@@ -857,6 +866,8 @@ CONSTRAINT [PK_CombosVendidos local] PRIMARY KEY ([ID])
 )
 GO
 CREATE TABLE [CombosVendidosItens Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
 [ComboVendidoId] uniqueidentifier NULL,
 [NumItem] varchar(100) NULL,
 [ComboId] int NULL,
@@ -899,6 +910,8 @@ CREATE TABLE [Comissões] (
 )
 GO
 CREATE TABLE [Comissões Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [ValorPIS] decimal(18,4) NULL,
 [Valor] decimal(18,4) NULL,
 [Repique] bit NULL DEFAULT 0,
@@ -1087,6 +1100,8 @@ CONSTRAINT [PK_Conciliação de Caixa] PRIMARY KEY ([Controle])
 )
 GO
 CREATE TABLE [Conciliação de Caixa Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
 [Valor Apurado] decimal(18,4) NULL,
 [Valor Banco Dados] decimal(18,4) NULL,
 [Valor Apurado Original] decimal(18,4) NULL,
@@ -1338,7 +1353,8 @@ CREATE TABLE [Configurações Conta] (
 [TelefoneAlerj] varchar(20) NULL,
 [TelefoneProcon] varchar(20) NULL,
 [Texto Identifica Consumidor] varchar(255) NULL,
-[Valor Mínimo Contra Vale] decimal(18,4) NULL DEFAULT 0
+[Valor Mínimo Contra Vale] decimal(18,4) NULL DEFAULT 0,
+[Imprimir Tempo Permanência] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Configurações Controles] (
@@ -1378,7 +1394,18 @@ CREATE TABLE [Configurações Controles] (
 [Valor_Sangria] decimal(18,4) NULL DEFAULT 0,
 [contabilizar_ticket_medio_produto] decimal(18,4) NULL DEFAULT 0,
 [senha_teclado_virtual] int NULL DEFAULT 0,
-[ticket_medio_na_tela] decimal(18,4) NULL DEFAULT 0
+[ticket_medio_na_tela] decimal(18,4) NULL DEFAULT 0,
+[NFe Reclassificacao Caixa] bit NULL DEFAULT 0,
+[Bloqueio Vendas] bit NULL DEFAULT 0,
+[Bloqueio Pedido Vendas] bit NULL DEFAULT 0,
+[Bloqueio Balcao] bit NULL DEFAULT 0,
+[Antecedencia Dias PV] bit NULL DEFAULT 0,
+[Dias Antecedencia PV] int NULL DEFAULT 0,
+[Nao Usar Orcamento] bit NULL DEFAULT 0,
+[Nao Usar Pedido Venda] bit NULL DEFAULT 0,
+[Impressao Cotacao Vendas ECF] bit NULL,
+[EntradaMercadoriaBaixarXMLNFe] bit NULL DEFAULT 0,
+[EntradaMercadoriaValidarNFeOnline] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Configurações Convenio09] (
@@ -1401,7 +1428,7 @@ CREATE TABLE [Configurações Entrega] (
 [Esta é a Central] varchar(100) NULL,
 [Habilitar Entrega Programada] bit NULL DEFAULT 0,
 [Habilitar Pedido em Espera] bit NULL DEFAULT 0,
-[Identificador de Chamadas] int NULL DEFAULT 0,
+[Identificador de Chamadas] varchar(100) NULL DEFAULT 0,
 [Imprimir Comprovante Troco no Caixa] bit NULL DEFAULT 0,
 [Imprimir Cupom na Expedição] bit NULL DEFAULT 0,
 [Imprimir Dados Cliente no Pedido] bit NULL DEFAULT 0,
@@ -1433,7 +1460,8 @@ CREATE TABLE [Configurações Entrega] (
 [Nome Cartão] varchar(100) NULL,
 [Nome Ticket] varchar(100) NULL,
 [Valor] decimal(18,4) NULL DEFAULT 0,
-[PagamentoTef] varchar(100) NULL
+[PagamentoTef] varchar(100) NULL,
+[Não Imprimir Cupom Entregador] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Configurações Fechamento Caixa] (
@@ -1474,7 +1502,9 @@ CREATE TABLE [Configurações Fechamento Caixa] (
 [Não Visualizar Fechamento] varchar(100) NULL,
 [Permitir Preenchimento do Bordero Automatico] varchar(100) NULL,
 [Reduzido] varchar(100) NULL,
-[Subdiretorio FTP] varchar(100) NULL
+[Subdiretorio FTP] varchar(100) NULL,
+[Limite Bloqueio Abertura] int NULL DEFAULT 0,
+[Tipo Bloqueio Abertura] int NULL DEFAULT 0
 )
 GO
 CREATE TABLE [CONFIG_EMAIL] (
@@ -1684,7 +1714,7 @@ CREATE TABLE [Configurações Multilojas] (
 )
 GO
 CREATE TABLE [Configurações Periféricos] (
-[Porta ECF] int NULL DEFAULT 0,
+[Porta ECF] varchar(100) NULL DEFAULT 0,
 [Modelo ECF] varchar(100) NULL,
 [Checar Venda Bruta] bit NULL DEFAULT 0,
 [Caminho TEF Discado] varchar(255) NULL,
@@ -1718,7 +1748,8 @@ CREATE TABLE [Configurações Periféricos] (
 [Senha Abertura Gaveta] varchar(100) NULL,
 [Serial Display Torre Cliente] varchar(100) NULL,
 [Serial PinPad Pendura] varchar(100) NULL,
-[TEF Dedicado] varchar(100) NULL
+[TEF Dedicado] varchar(100) NULL,
+[Série ECF] varchar(100) NULL
 )
 GO
 CREATE TABLE [Configurações Rede] (
@@ -1816,7 +1847,8 @@ CREATE TABLE [ConfiguracoesFidelidadeWEB] (
 [FidelidadeWeb] bit NULL DEFAULT 0,
 [ImprimirSaldo] bit NULL DEFAULT 0,
 [PontoDobroSemanaAniversario] bit NULL DEFAULT 0,
-[SaldoPontoRecebimento] bit NULL DEFAULT 0
+[SaldoPontoRecebimento] bit NULL DEFAULT 0,
+[TempoChecagemEnvioPontoPendencia] int NULL DEFAULT 0
 )
 GO
 CREATE TABLE [ConfiguracoesSat] (
@@ -2010,6 +2042,9 @@ CONSTRAINT [PK_Conta Corrente Assinada] PRIMARY KEY ([CONTROLE])
 )
 GO
 CREATE TABLE [Conta Corrente Assinada Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Loja] int NULL
 )
 GO
@@ -2104,6 +2139,9 @@ CREATE TABLE [Contas Canceladas] (
 )
 GO
 CREATE TABLE [Contas Canceladas Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL
 )
 GO
@@ -2164,6 +2202,9 @@ CREATE TABLE [Contas Reimpressas] (
 )
 GO
 CREATE TABLE [Contas Reimpressas Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL
 )
 GO
@@ -2181,7 +2222,20 @@ CREATE TABLE [Contra Vales Emitidos] (
 )
 GO
 CREATE TABLE [Contra Vales Emitidos Local] (
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Data/Hora] datetime NULL,
+[Operador] varchar(100) NULL,
+[Valor] decimal(18,4) NULL,
+[Período] varchar(100) NULL,
+[Loja] int NULL,
+[Entrega] bit NULL DEFAULT 0,
+[Nº Cupom] int NULL,
+[Nº Caixa] int NULL,
+[Delivery Live] bit NULL DEFAULT 0,
+[GuidNfe] varchar(50) NULL,
+[GuidVenda] varchar(50) NULL,
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Controle Acesso] (
@@ -2330,6 +2384,8 @@ CREATE TABLE [Descontos] (
 )
 GO
 CREATE TABLE [Descontos Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Data Caixa] datetime NULL,
 [Nº Cupom] int NULL,
 [Nº Caixa] int NULL,
@@ -2446,6 +2502,8 @@ CREATE TABLE [ECF Item Log] (
 )
 GO
 CREATE TABLE [ECF Item Log Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Quantidade] decimal(18,4) NULL,
 [Valor Liquido] decimal(18,4) NULL,
 [Data Movimento] datetime NULL,
@@ -2585,6 +2643,8 @@ CREATE TABLE [ECF Log] (
 GO
 CREATE TABLE [ECF Log Local] (
 [CCF] int NULL,
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [NFCe] bit NULL DEFAULT 0,
 [Num_Serie_NF] decimal(18,4) NULL,
 [Nº Loja] int NULL,
@@ -2798,13 +2858,13 @@ CREATE TABLE [Estoque] (
 [COFINS] decimal(18,4) NULL,
 [PER_REDUCAO_BC_ICMS] decimal(18,4) NULL,
 [CFOP_Venda] varchar(100) NULL,
-[CST_CSOSN_Venda] decimal(18,4) NULL,
+[CST_CSOSN_Venda] varchar(100) NULL,
 [CST_PIS] varchar(100) NULL,
 [CST_COFINS] varchar(100) NULL,
 [Movimentação] varchar(100) NULL,
 [m] varchar(100) NULL,
 [Integracao Digitot] bit NULL DEFAULT 0,
-[CodServicoAbrasf] decimal(18,4) NULL,
+[CodServicoAbrasf] varchar(100) NULL,
 [IndicadorExigibilidadeISS] varchar(100) NULL,
 [IndicadorIncentivoFiscal] bit NULL DEFAULT 0,
 [Pesável] bit NULL DEFAULT 0,
@@ -2879,7 +2939,7 @@ CREATE TABLE [Estoque] (
 [Promo Data Fim] datetime NULL,
 [Promo Hora Inicio] varchar(100) NULL,
 [Promo Hora Fim] varchar(100) NULL,
-[Promo Percentual] decimal(18,4) NULL,
+[Promo Percentual] bit NULL DEFAULT 0,
 [Exige Observação] bit NULL DEFAULT 0,
 [Integracao Chopp Control] bit NULL DEFAULT 0,
 [Inventario no Fechamento] bit NULL DEFAULT 0,
@@ -3050,6 +3110,7 @@ CREATE TABLE [FaseConsumoMesa] (
 GO
 CREATE TABLE [Fechamento de Caixa] (
 [Data/Hora Abertura] datetime NULL,
+[Nº Fechamento] int NULL,
 [Período Abertura] varchar(100) NULL,
 [Nº Caixa] int NULL,
 [Loja] int NULL,
@@ -3058,6 +3119,11 @@ CREATE TABLE [Fechamento de Caixa] (
 [Data/Hora Fechamento] datetime NULL,
 [Operador Abertura] varchar(100) NULL,
 [Troco] decimal(18,4) NULL,
+[Saldo Abertura] decimal(18,4) NULL,
+[Saldo Fechamento] decimal(18,4) NULL,
+[Contagem] varchar(100) NULL,
+[Acumulador Cortesia] decimal(18,4) NULL,
+[Acumulador Pendura] decimal(18,4) NULL,
 [Valor Total] decimal(18,4) NULL,
 [Operador Fechamento] varchar(100) NULL,
 [Data Movimento] datetime NULL,
@@ -3152,10 +3218,23 @@ CREATE TABLE [Fechamentos Recebidos] (
 )
 GO
 CREATE TABLE [FidelidadeMensagemSaldo] (
+[PrimeiraParteMensagem] varchar(255) NULL,
+[SegundaParteMensagem] varchar(255) NULL,
+[TerceiraParteMensagem] varchar(255) NULL,
+[MensagemRodape] varchar(255) NULL,
 [CodigoLoja] int NULL
 )
 GO
 CREATE TABLE [FidelidadeOferta] (
+[ID] uniqueidentifier NULL,
+[CodigoProduto] decimal(18,4) NULL,
+[DescricaoOferta] varchar(255) NULL,
+[PontoTroca] int NULL,
+[DataInicioOferta] datetime NULL,
+[DataFimOferta] datetime NULL,
+[DescontoTroca] decimal(18,4) NULL,
+[ValorTroca] decimal(18,4) NULL,
+[TipoOferta] int NULL,
 [CodigoLoja] int NULL
 )
 GO
@@ -3328,7 +3407,7 @@ CREATE TABLE [G-ECF Ativo] (
 GO
 CREATE TABLE [G-ECF Comandos] (
 [G-Ecf Pagamentos] varchar(100) NULL,
-[Nsu] decimal(18,4) NULL,
+[Nsu] int NULL,
 [ImpressaoBloqueada] bit NULL DEFAULT 0,
 [Servidor G-ECF] varchar(100) NULL,
 [Finalizado] bit NULL DEFAULT 0,
@@ -3356,40 +3435,58 @@ CREATE TABLE [G-ECF Configurações] (
 )
 GO
 CREATE TABLE [G-ECF Dados] (
-[Nsu] decimal(18,4) NULL,
+[Nsu] int NULL,
+[Valor] decimal(18,4) NULL,
+[Código Produto] float NULL,
+[Nome Produto] varchar(100) NULL,
+[Tributo] varchar(10) NULL,
+[Imposto] decimal(18,4) NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
 [Contador Inteiros] int NULL,
-[Código Produto] float NULL
+[1/3] bit NULL DEFAULT 0,
+[Cancelado] bit NULL DEFAULT 0,
+[Desconto] decimal(18,4) NULL,
+[TEF] bit NULL DEFAULT 0,
+[cpfSocioTorcedor] varchar(20) NULL,
+[descontoSocioTorcedor] decimal(18,4) NULL,
+[codProdutoPai] float NULL,
+[dataVenda] datetime NULL,
+[PrecoOriginal] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [G-ECF Pagamentos] (
-[Nsu] decimal(18,4) NULL,
+[Nsu] int NULL,
 [Dinheiro] decimal(18,4) NULL,
 [Cheque] decimal(18,4) NULL,
 [Cartao] decimal(18,4) NULL,
 [Ticket] decimal(18,4) NULL,
-[Contra Vale] varchar(100) NULL,
-[Assinada] varchar(100) NULL,
-[Cortesia] varchar(100) NULL,
+[Contra Vale] decimal(18,4) NULL,
+[Assinada] decimal(18,4) NULL,
+[Cortesia] decimal(18,4) NULL,
 [Acrescimo/Desconto] decimal(18,4) NULL,
-[Acrescimo] decimal(18,4) NULL,
+[Acrescimo] bit NULL DEFAULT 0,
 [CPF] varchar(20) NULL,
 [Tela] varchar(100) NULL,
+[Mesa] int NULL,
 [Texto Promocional] varchar(255) NULL,
 [Cliente] varchar(100) NULL,
 [Endereco] varchar(255) NULL,
-[Contra Vale Retorno] varchar(255) NULL,
+[Contra Vale Retorno] decimal(18,4) NULL,
 [Texto Gerencial] varchar(255) NULL,
 [Numero Inicio] int NULL,
 [Numero Fim] int NULL,
-[Por Serial] varchar(100) NULL,
-[Consumacao] bit NULL DEFAULT 0,
+[Por Serial] bit NULL DEFAULT 0,
+[Consumacao] decimal(18,4) NULL,
 [TaxaEntrega] decimal(18,4) NULL,
 [ValorTotalConta] decimal(18,4) NULL,
 [ValorSubTotalConta] decimal(18,4) NULL,
 [Cidade] varchar(100) NULL,
 [nomeSetorVenda] varchar(100) NULL,
 [GuidVenda] varchar(50) NULL,
-[TaxaServico] decimal(18,4) NULL
+[TaxaServico] decimal(18,4) NULL,
+[AcrescimoFracionado] decimal(18,4) NULL,
+[UsarPontosFidelidade] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [G-ECF Realizados] (
@@ -3402,7 +3499,7 @@ CREATE TABLE [G-ECF Realizados] (
 )
 GO
 CREATE TABLE [GECFCartoes] (
-[NSU] decimal(18,4) NULL,
+[NSU] int NULL,
 [NomeCartao] varchar(100) NULL,
 [ValorCartao] decimal(18,4) NULL
 )
@@ -3613,23 +3710,23 @@ CREATE TABLE [Live Status] (
 GO
 CREATE TABLE [Livro Caixa] (
 [Entrada] decimal(18,4) NULL,
-[Saida] bit NULL DEFAULT 0,
+[Saida] decimal(18,4) NULL DEFAULT 0,
 [Código Conta] int NULL,
 [Loja] int NULL,
 [Deletado] bit NULL DEFAULT 0,
 [Data Lançamento] datetime NULL,
-[Controle] int IDENTITY(1,1) NOT NULL,
+[Controle] int NOT NULL,
 [GUID] varchar(50) NULL,
 [N Controle] int NULL,
 [N Controle Recebimento] int NULL,
 [Compensado] bit NULL DEFAULT 0,
 [Cheque] varchar(100) NULL,
 [Fornecedor] varchar(100) NULL,
-[Número Documento] int NULL,
+[Número Documento] varchar(100) NULL,
 [Histórico1] varchar(255) NULL,
 [Saldo] decimal(18,4) NULL,
 [Automático] varchar(100) NULL,
-[Código Barras] float NULL,
+[Código Barras] varchar(100) NULL,
 [Data Emissao Novo] datetime NULL,
 [Data Emissão] datetime NULL,
 [Histórico2] varchar(255) NULL,
@@ -3638,7 +3735,17 @@ CREATE TABLE [Livro Caixa] (
 [Plano de Contas2] varchar(100) NULL,
 [Transfere] varchar(100) NULL,
 [Valor Original] decimal(18,4) NULL,
-CONSTRAINT [PK_Livro Caixa] PRIMARY KEY ([Controle])
+[Banco] varchar(100) NULL,
+[Extorno] bit NULL DEFAULT 0,
+[Operador] varchar(100) NULL,
+[NumeroDocumento] varchar(100) NULL,
+[Código Contábil] decimal(18,4) NULL,
+[Descrição Contábil] varchar(255) NULL,
+[Múltiplo] bit NULL DEFAULT 0,
+[Data Atualização] datetime NULL,
+[Operador Exclusão] varchar(100) NULL,
+[Data Exclusão] datetime NULL,
+[Motivo Exclusão] varchar(255) NULL
 )
 GO
 CREATE TABLE [Livros Fiscais] (
@@ -3658,7 +3765,9 @@ CREATE TABLE [Livros Fiscais] (
 [ECF] varchar(100) NULL,
 [Loja] int NULL,
 [Contador Z Final] int NULL,
-CONSTRAINT [PK_Livros Fiscais] PRIMARY KEY ([Contador])
+CONSTRAINT [PK_Livros Fiscais] PRIMARY KEY ([Contador]),
+[Operador] varchar(100) NULL,
+[Manual] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Livros Fiscais Local] (
@@ -4155,6 +4264,7 @@ CREATE TABLE [Movimentação] (
 [nomeCliente] varchar(100) NULL,
 [Gerado] decimal(18,4) NULL,
 [CooConferenciaConta] decimal(18,4) NULL,
+[NumeroSerieECFConferenciaConta] varchar(50) NULL,
 [Data/Hora] datetime NULL,
 [telefone] varchar(20) NULL,
 [Nº NFD] int NULL,
@@ -4466,7 +4576,11 @@ CREATE TABLE [Nº Cupom Atual] (
 )
 GO
 CREATE TABLE [Nº Cupons Zerados] (
-[Data Zeramento] datetime NULL
+[Data Zeramento] datetime NULL,
+[Nº Caixa] int NULL,
+[Operador] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Zerado] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Nº NFe Atual] (
@@ -4571,38 +4685,41 @@ CREATE TABLE [Operadoras] (
 )
 GO
 CREATE TABLE [ORCAMENTO] (
-[DESCONTO] decimal(18,4) NULL,
-[SUBTOTAL] decimal(18,4) NULL,
-[TOTAL] decimal(18,4) NULL,
-[VALOR_ENTREGA] decimal(18,4) NULL,
-[CANCELADO] bit NULL DEFAULT 0,
-[Código Cliente] int NULL,
+[ID_ORCAMENTO] int IDENTITY(1,1) NOT NULL,
 [Código Loja] int NULL,
-[Código Produto] float NULL,
+[Código Cliente] int NULL,
+[ESTADO_ORCAMENTO] int NULL DEFAULT 0,
+[SUBTOTAL] decimal(18,4) NULL,
+[DESCONTO] decimal(18,4) NULL,
+[VALOR_ENTREGA] decimal(18,4) NULL,
+[TOTAL] decimal(18,4) NULL,
 [DOCUMENTO_CLIENTE] varchar(100) NULL,
-[DTALTERACAO] datetime NULL,
-[DTCADASTRO] datetime NULL,
-[DT_ALTERACAO] datetime NULL,
-[DescontoSocioTorcedor] decimal(18,4) NULL,
-[ESTADO_ORCAMENTO] varchar(100) NULL,
-[ESTOQUE ONLINE] decimal(18,4) NULL,
-[FLG_ECF] varchar(100) NULL,
-[GuidVenda] varchar(50) NULL,
+[GuidVenda] uniqueidentifier NULL,
 [ID_DAV] int NULL,
-[ID_ORCAMENTO] int NULL,
-[ID_TIPO_NOTA] int NULL,
-[Nome Cliente] varchar(100) NULL,
-[Nome Produto] varchar(100) NULL,
-[OPERADOR] varchar(100) NULL,
-[OPERADOR_ALT] varchar(100) NULL,
+[DTCADASTRO] datetime NULL,
+[DTALTERACAO] datetime NULL,
 [OPERADOR_CAD] varchar(100) NULL,
-[PRECO] decimal(18,4) NULL,
+[OPERADOR_ALT] varchar(100) NULL,
+CONSTRAINT [PK_ORCAMENTO] PRIMARY KEY ([ID_ORCAMENTO])
+)
+GO
+CREATE TABLE [ITEM_ORCAMENTO] (
+[ID_ORCAMENTO] int NOT NULL,
+[Código Loja] int NULL,
+[SEQ_ITEM_ORCAMENTO] int IDENTITY(1,1) NOT NULL,
+[Código Produto] float NULL,
+[Nome Produto] varchar(100) NULL,
 [QUANTIDADE] decimal(18,4) NULL,
-[SEQ_ITEM_ORCAMENTO] int NULL,
-[Orcamento Atual] decimal(18,4) NULL,
-[lst Produto] decimal(18,4) NULL,
-[Item Atual] decimal(18,4) NULL,
-[Valor Desconto] decimal(18,4) NULL
+[PRECO] decimal(18,4) NULL,
+[DESCONTO] decimal(18,4) NULL DEFAULT 0,
+[DescontoSocioTorcedor] decimal(18,4) NULL,
+[ID_TIPO_NOTA] int NULL,
+[OPERADOR] varchar(100) NULL,
+[DT_ALTERACAO] datetime NULL,
+[CANCELADO] bit NULL DEFAULT 0,
+[ESTOQUE ONLINE] bit NULL DEFAULT 0,
+[GuidVenda] uniqueidentifier NULL,
+CONSTRAINT [PK_ITEM_ORCAMENTO] PRIMARY KEY ([SEQ_ITEM_ORCAMENTO])
 )
 GO
 CREATE TABLE [PAFECF_BLOCOVII] (
@@ -4984,6 +5101,9 @@ CREATE TABLE [Pedidos Cancelados ECF] (
 )
 GO
 CREATE TABLE [Pedidos Cancelados Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Operador] varchar(100) NULL,
 [Data Caixa] datetime NULL
 )
@@ -5096,6 +5216,11 @@ CREATE TABLE [Pontos Franquia] (
 [Código Loja] int NULL,
 [Data Pontuação] datetime NULL,
 [Contador] int IDENTITY(1,1) NOT NULL,
+[Data Lançamento] datetime NULL,
+[Operador] varchar(100) NULL,
+[Código Motivo] int NULL,
+[Nome Motivo] varchar(100) NULL,
+[Quantidade Ponto] decimal(18,4) NULL,
 CONSTRAINT [PK_Pontos Franquia] PRIMARY KEY ([Contador])
 )
 GO
@@ -5149,6 +5274,7 @@ CREATE TABLE [Produto] (
 [Operador Venda] varchar(100) NULL,
 [Data Movimento] datetime NULL,
 [GuidNfe] varchar(50) NULL,
+[CPF ou CNPJ Consumidor] varchar(20) NULL,
 [Hora] decimal(18,4) NULL,
 [CodigoAgenteTuristico] int NULL,
 [Pendura] bit NULL DEFAULT 0,
@@ -5333,7 +5459,11 @@ CREATE TABLE [Produto Cortesia Cliente] (
 )
 GO
 CREATE TABLE [Produto Local] (
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [Código Produto] float NULL,
+[Nº Terminal] int NULL,
+[Local Impressão] varchar(100) NULL,
 [Nome Produto] varchar(100) NULL,
 [Preço] decimal(18,4) NULL,
 [Tributo] decimal(18,4) NULL,
@@ -5638,8 +5768,27 @@ CREATE TABLE [RetornosSAT] (
 )
 GO
 CREATE TABLE [Sangrias Local] (
-[Tipo Pagamento] int NULL,
+[Data Operação] datetime NULL,
+[Valor] decimal(18,4) NULL,
+[Tipo Pagamento] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Operador] varchar(100) NULL,
+[Período] varchar(100) NULL,
+[Nº Fechamento] int NULL,
+[Data/Hora] datetime NULL,
 [Código Loja] int NULL,
+[Nº Caixa] int NULL,
+[Data Caixa] datetime NULL,
+[Gravar em Moviment] bit NULL DEFAULT 0,
+[COO] int NULL,
+[Forma Venda] varchar(100) NULL,
+[Data ECF] datetime NULL,
+[Número ECF] varchar(100) NULL,
+[Série ECF] varchar(100) NULL,
+[Explique] varchar(255) NULL,
+[Tela] varchar(100) NULL,
+[Data Movimento ECF] datetime NULL,
+[Motivo] varchar(255) NULL,
 [Marcar] bit NULL DEFAULT 0
 )
 GO
@@ -5919,6 +6068,9 @@ CREATE TABLE [ToPayIntegracao] (
 )
 GO
 CREATE TABLE [Totalizador Local] (
+[Nº Fechamento] int NULL,
+[Nº Caixa] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
 [SubTotalDocumento] decimal(18,4) NULL,
 [TotalDocumento] decimal(18,4) NULL,
 [ValorPIS] decimal(18,4) NULL,
@@ -6296,12 +6448,16 @@ CREATE PROCEDURE [Abertura_Caixa_Inserir]
 @Nº_Caixa int = NULL,
 @NomePC varchar(255) = NULL
 AS
-INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa], [Nome Caixa]) VALUES (@Abertura, @Troco, @Operador, @Periodo, @Nº_Caixa, @NomePC)
+INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Saldo Atual], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa], [Nome Caixa]) VALUES (@Abertura, @Saldo, @Troco, @Operador, @Periodo, @Nº_Caixa, @NomePC)
 GO
 CREATE PROCEDURE [Abertura_Caixa_Seleciona_Saldo]
-@CaixaNumero decimal(18,4) = NULL
+@CaixaNumero decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Abertura Caixa]
+-- the balance the till's last closing left, 0 when none closed yet (the screen always reads one row)
+SELECT ISNULL((SELECT TOP 1 [Saldo Fechamento] FROM [Fechamento de Caixa]
+WHERE [Nº Caixa] = @CaixaNumero AND (@Loja IS NULL OR [Loja] = @Loja) AND [Data/Hora Fechamento] IS NOT NULL
+ORDER BY [Data/Hora Fechamento] DESC, [Contador] DESC), 0) AS [Saldo Fechamento]
 GO
 CREATE PROCEDURE [Adicional_Insert]
 @Código_Produto float = NULL,
@@ -6439,14 +6595,17 @@ SELECT * FROM [Estoque] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Códig
 GO
 CREATE PROCEDURE [Baixa_Estoque_Seleciona_Produtos_Agrupados]
 AS
-SELECT * FROM [Estoque]
+-- the register's items sold and not yet taken from stock, per product, terminal and print place
+SELECT [Código Produto], SUM([Quantidade]) AS [Quantidade], [Nº Terminal], [Local Impressão], MAX([Data Caixa]) AS [Data Caixa], [Composição]
+FROM [Produto Local] WHERE ISNULL([Baixa de Estoque], 0) = 0
+GROUP BY [Código Produto], [Nº Terminal], [Local Impressão], [Composição]
 GO
 CREATE PROCEDURE [Baixa_Estoque_True_Agrupados]
-@Comando varchar(255) = NULL,
+@Comando float = NULL,
 @Terminal int = NULL,
 @Impressão varchar(255) = NULL
 AS
-SELECT * FROM [Estoque]
+UPDATE [Produto Local] SET [Baixa de Estoque] = 1 WHERE [Código Produto] = @Comando AND ISNULL([Nº Terminal], 0) = ISNULL(@Terminal, 0) AND ISNULL([Local Impressão], '') = ISNULL(@Impressão, '')
 GO
 CREATE PROCEDURE [Balcao_Pendente_Carrega_Grade]
 @Then varchar(255) = NULL
@@ -6595,26 +6754,32 @@ AS
 SELECT * FROM [Cadastro Ruas]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Inserir_Registro]
-@RD_ColReg varchar(255) = NULL,
-@C_Texto varchar(255) = NULL,
-@C_Texto2 varchar(255) = NULL,
-@C_Texto3 varchar(255) = NULL,
-@C_Texto4 varchar(255) = NULL,
-@C_Texto5 varchar(255) = NULL,
-@RD_ColReg2 varchar(255) = NULL,
-@C_Texto6 varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@CEP varchar(10) = NULL,
+@NomeRua varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Tipo varchar(100) = NULL,
+@UF varchar(2) = NULL,
+@TaxaEntrega decimal(18,4) = NULL,
+@Observacao varchar(255) = NULL,
+@Operador varchar(100) = NULL,
+-- two flags the screen passes as False; nothing reads them
 @p10 bit = NULL,
 @p11 bit = NULL,
-@null varchar(255) = NULL,
-@null2 varchar(255) = NULL
+@IBGECidade varchar(100) = NULL,
+@IBGEUF varchar(2) = NULL
 AS
-INSERT INTO [Cadastro Ruas] ([RD ColReg], [C Texto], [Operador], [null]) VALUES (@RD_ColReg, @C_Texto, @Operador, @null)
+INSERT INTO [Cadastro Ruas] ([BAIRRO], [CEP], [NOME_RUA], [CIDADE], [TIPO], [UF], [Taxa de Entrega], [Observação], [Operador], [IBGE Cidade], [IBGE UF])
+VALUES (@Bairro, @CEP, @NomeRua, @Cidade, @Tipo, @UF, @TaxaEntrega, @Observacao, @Operador, @IBGECidade, @IBGEUF)
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Seleciona_Registro]
-@Codigo float = NULL
+@Codigo float = NULL,
+@Maximo bit = 0
 AS
-SELECT * FROM [Cadastro Ruas] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+-- @Maximo 1: the street saved last
+SELECT * FROM [Cadastro Ruas]
+WHERE (ISNULL(@Maximo, 0) = 0 AND [Contador] = @Codigo)
+   OR (@Maximo = 1 AND [Contador] = (SELECT MAX([Contador]) FROM [Cadastro Ruas]))
 GO
 CREATE PROCEDURE [Caixa_XML_Enviado_Insert]
 @Envio datetime = NULL,
@@ -6835,11 +7000,23 @@ AS
 DELETE FROM [Clientes] WHERE [Codigo] = @Codigo AND [Loja] = @Loja AND [Deletado] = @Deletado AND [Operador] = @Operador
 GO
 CREATE PROCEDURE [Clientes_Destinatario_Carrega_Grade]
-@criterio_1 varchar(255) = NULL,
+@criterio_1 int = NULL,
 @BuscaRapida_2 varchar(255) = NULL,
 @Loja_3 int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Loja_3 IS NULL OR [Loja] = @Loja_3)
+-- @criterio_1: 0 name, 1 phone, 2 CPF, 3 CNPJ, 4 client code (065's CriterioPesquisaDestinatarioEnum)
+SELECT [Código Cliente] AS [Codigo], [Nome Cliente] AS [Nome], [CPF], [CNPJ], CAST(ISNULL([Tipo_Pessoa], 0) AS int) AS [TipoCliente],
+ISNULL([Inscricao_Estadual], [Inscrição Estadual]) AS [Inscricao_Estadual], [Loja], [DDD], [Telefone], [Endereço] AS [Logradouro], [Numero], [Complemento], [Bairro],
+ISNULL([UF], [Estado]) AS [UF], CAST(ISNULL([IBGE_Municipio], [IBGE Municipio]) AS int) AS [IBGE_Municipio], [Cidade] AS [Municipio], [e-mail] AS [Email], [CEP], CAST(0 AS int) AS [TipoDestinatario]
+FROM [Clientes]
+WHERE (@Loja_3 IS NULL OR @Loja_3 = 0 OR [Loja] = @Loja_3)
+AND (ISNULL(@BuscaRapida_2, '') = ''
+OR (@criterio_1 = 0 AND [Nome Cliente] LIKE '%' + @BuscaRapida_2 + '%')
+OR (@criterio_1 = 1 AND [Telefone] LIKE '%' + @BuscaRapida_2 + '%')
+OR (@criterio_1 = 2 AND [CPF] LIKE '%' + @BuscaRapida_2 + '%')
+OR (@criterio_1 = 3 AND [CNPJ] LIKE '%' + @BuscaRapida_2 + '%')
+OR (@criterio_1 = 4 AND CAST([Código Cliente] AS varchar(20)) = @BuscaRapida_2))
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Endereco_Consulta]
 @Código_Cliente int = NULL,
@@ -6977,7 +7154,7 @@ CREATE PROCEDURE [Clientes_Inserir_Registro]
 @CpfNoCupomFiscalFidelidade_66 bit = NULL,
 @NomeTimeFutebol_67 varchar(255) = NULL
 AS
-INSERT INTO [Clientes] ([Nome Cliente], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDD], [Telefone], [Fax], [Email], [RG], [CPF], [Cartão de Crédito], [Nº Cartão], [Cheque Sem Fundo], [Data Nascimento], [Tipo], [Mala Direta], [Observação], [Fidelidade], [Homem], [Não aceitar Pendura], [Taxa Entraga], [www], [Desconto], [Limite], [Loja], [CGC], [Inscricao_Estadual], [GUID], [CodigoExterno], [Observacao Bloqueia], [Deletado], [Cliente Especial], [Texto Sugestão], [Código Segurança Cartão], [Validade Cartão], [Tipo Midia], [Tipo Moradia], [Contador CEP], [Atualizado], [Novo], [CNPJ Empresa], [Nome Empresa], [Código Setor Empresa], [Nome Setor Empresa], [Código Tipo Funcionário], [Nome Tipo Funcionário], [Codigo], [Numero Cracha], [IBGE_Municipio], [IBGE UF], [Numero], [Complemento], [Codigo_Regiao], [Contato_Comercial], [DDD_Celular], [DDD_FAX], [DDD_Comercial], [Telefone_comercial], [Email_Alternativo], [Tipo_Pessoa], [Telefone_Celular], [FidelidadeWeb], [SolicitarCPFNota], [CpfNoCupomFiscalFidelidade], [NomeTimeFutebol]) VALUES (@Nome_Cliente_1, @Operador_2, @Endereco_3, @Bairro_4, @Cidade_5, @Estado_6, @CEP_7, @DDD_8, @Telefone_9, @Fax_10, @Email_11, @RG_12, @CPF_13, @Cartao_Credito_14, @Nº_Cartao_15, @Cheque_Sem_Fundo_16, @Data_Nascimento_17, @Tipo_18, @Mala_Direta_19, @Observacao_20, @Fidelidade_21, @Homem_22, @Nao_Aceitar_Pendura_23, @Taxa_Entraga_24, @www_25, @Desconto_26, @Limite_27, @Loja_28, @CGC_29, @Inscricao_Estadual_30, @GUID_31, @Codigo_Externo_32, @Observacao_Bloqueia_33, @Deletado_34, @ClienteEspecial_35, @TextoSugestao_36, @Codigo_Seguranca_Cartao_37, @Validade_Cartao_38, @Tipo_Midia_39, @Tipo_Moradia_40, @Contador_CEP_41, @Atualizado_42, @Novo_43, @CNPJ_Empresa_44, @Nome_Empresa_45, @Código_Setor_Empresa_46, @Nome_Setor_Empresa_47, @Código_Tipo_Funcionário_48, @Nome_Tipo_Funcionário_49, @Codigo_0, @Numero_Cracha_50, @IBGE_Municipio_51, @IBGE_UF_52, @Numero_53, @Complemento_54, @CodigoRegiao_55, @ContatoComercial_56, @DDDCelular_57, @DDDFax_58, @DDDComercial_59, @TelefoneComercial_60, @Emailalternativo_61, @TipoPessoa_62, @TelefoneCelular_63, @FidelidadeWeb_64, @SolicitarCPFNota_65, @CpfNoCupomFiscalFidelidade_66, @NomeTimeFutebol_67)
+INSERT INTO [Clientes] ([Nome Cliente], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDD], [Telefone], [Fax], [Email], [RG], [CPF], [Cartão de Crédito], [Nº Cartão], [Cheque Sem Fundo], [Data Nascimento], [Tipo], [Mala Direta], [Observação], [Fidelidade], [Homem], [Não aceitar Pendura], [Taxa Entrega], [www], [Desconto], [Limite], [Loja], [CGC], [Inscricao_Estadual], [GUID], [CodigoExterno], [Observacao Bloqueia], [Deletado], [Cliente Especial], [Texto Sugestão], [Código Segurança Cartão], [Validade Cartão], [Tipo Midia], [Tipo Moradia], [Contador CEP], [Atualizado], [Novo], [CNPJ Empresa], [Nome Empresa], [Código Setor Empresa], [Nome Setor Empresa], [Código Tipo Funcionário], [Nome Tipo Funcionário], [Codigo], [Numero Cracha], [IBGE_Municipio], [IBGE UF], [Numero], [Complemento], [Codigo_Regiao], [Contato_Comercial], [DDD_Celular], [DDD_FAX], [DDD_Comercial], [Telefone_comercial], [Email_Alternativo], [Tipo_Pessoa], [Telefone_Celular], [FidelidadeWeb], [SolicitarCPFNota], [CpfNoCupomFiscalFidelidade], [NomeTimeFutebol]) VALUES (@Nome_Cliente_1, @Operador_2, @Endereco_3, @Bairro_4, @Cidade_5, @Estado_6, @CEP_7, @DDD_8, @Telefone_9, @Fax_10, @Email_11, @RG_12, @CPF_13, @Cartao_Credito_14, @Nº_Cartao_15, @Cheque_Sem_Fundo_16, @Data_Nascimento_17, @Tipo_18, @Mala_Direta_19, @Observacao_20, @Fidelidade_21, @Homem_22, @Nao_Aceitar_Pendura_23, @Taxa_Entraga_24, @www_25, @Desconto_26, @Limite_27, @Loja_28, @CGC_29, @Inscricao_Estadual_30, @GUID_31, @Codigo_Externo_32, @Observacao_Bloqueia_33, @Deletado_34, @ClienteEspecial_35, @TextoSugestao_36, @Codigo_Seguranca_Cartao_37, @Validade_Cartao_38, @Tipo_Midia_39, @Tipo_Moradia_40, @Contador_CEP_41, @Atualizado_42, @Novo_43, @CNPJ_Empresa_44, @Nome_Empresa_45, @Código_Setor_Empresa_46, @Nome_Setor_Empresa_47, @Código_Tipo_Funcionário_48, @Nome_Tipo_Funcionário_49, @Codigo_0, @Numero_Cracha_50, @IBGE_Municipio_51, @IBGE_UF_52, @Numero_53, @Complemento_54, @CodigoRegiao_55, @ContatoComercial_56, @DDDCelular_57, @DDDFax_58, @DDDComercial_59, @TelefoneComercial_60, @Emailalternativo_61, @TipoPessoa_62, @TelefoneCelular_63, @FidelidadeWeb_64, @SolicitarCPFNota_65, @CpfNoCupomFiscalFidelidade_66, @NomeTimeFutebol_67)
 GO
 CREATE PROCEDURE [Clientes_Inserir_Registro_Ferramentas]
 @drSQL2Col varchar(255) = NULL,
@@ -7062,7 +7239,7 @@ CREATE PROCEDURE [Clientes_Seleciona_PedidosOnline]
 @Telefone varchar(255) = NULL,
 @CodigoLoja int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@CodigoLoja IS NULL OR [Código Loja] = @CodigoLoja)
+SELECT TOP 1 [Código] FROM [Clientes] WHERE (@CodigoLoja IS NULL OR [Loja] = @CodigoLoja) AND ((ISNULL(@CPF, '') <> '' AND REPLACE(REPLACE([CPF], '.', ''), '-', '') = @CPF) OR (ISNULL(@CNPJ, '') <> '' AND REPLACE(REPLACE(REPLACE([CGC], '.', ''), '-', ''), '/', '') = @CNPJ) OR (ISNULL(@CPF, '') = '' AND ISNULL(@CNPJ, '') = '' AND [Telefone] = @Telefone)) ORDER BY [Código] DESC
 GO
 CREATE PROCEDURE [Clientes_Seleciona_Registro]
 @CodigoCliente int = NULL,
@@ -7520,7 +7697,7 @@ CREATE PROCEDURE [Configuracao_Balcao_Update]
 @Imprimir_Cozinha_Balcão bit = NULL,
 @Gravar_Cancelamentos_Histórico_F9_Balcão varchar(255) = NULL,
 @Pedir_Senha_Cancelamentos_F8_Balcão bit = NULL,
-@Balcao_Pedir_Senha_Cancelamentos_Menos varchar(255) = NULL,
+@Pedir_Senha_Cancelamentos_Menos_Balcao varchar(255) = NULL,
 @Perguntar_Nomes_Recebimento_Balcão varchar(255) = NULL,
 @Balcao_Imprimir_Tickets1a1 decimal(18,4) = NULL,
 @Balcao_Nao_Usar_Observacoes varchar(255) = NULL,
@@ -7540,7 +7717,7 @@ CREATE PROCEDURE [Configuracao_Balcao_Update]
 @PedirAtendenteAgente bit = NULL,
 @Balcao_Pedir_Dados_Consumidor_ECF_Recebimento varchar(255) = NULL
 AS
-UPDATE [Configurações Balcao] SET [Imprimir Bar Balcão] = @Imprimir_Bar_Balcão, [Imprimir Copa Balcão] = @Imprimir_Copa_Balcão, [Imprimir Copa2 Balcão] = @Imprimir_Copa2_Balcão, [Imprimir Copa3 Balcão] = @Imprimir_Copa3_Balcão, [Imprimir Cozinha Balcão] = @Imprimir_Cozinha_Balcão, [Gravar Cancelamentos Histórico F9 Balcão] = @Gravar_Cancelamentos_Histórico_F9_Balcão, [Pedir Senha Cancelamentos F8 Balcão] = @Pedir_Senha_Cancelamentos_F8_Balcão, [Perguntar Nomes Recebimento Balcão] = @Perguntar_Nomes_Recebimento_Balcão, [Balcao Imprimir Tickets1a1] = @Balcao_Imprimir_Tickets1a1, [Balcao Nao Usar Observacoes] = @Balcao_Nao_Usar_Observacoes, [Imprimir Todos Produtos no Relançamento] = @Imprimir_Todos_Produtos_no_Relançamento, [Imprimir Conferência de Produtos ao Suspender Balcão] = @Imprimir_Conferência_de_Produtos_ao_Suspender_Balcão, [Palavra Chave Ticket 1 a 1] = @Palavra_Chave_Ticket_1_a_1, [Bloquear Pedido Pendente] = @Bloquear_Pedido_Pendente, [Digitacao por Codigo no Touch] = @Digitacao_por_Codigo_no_Touch, [Imprimir Copa4 Balcão] = @Imprimir_Copa4_Balcão, [Imprimir Copa5 Balcão] = @Imprimir_Copa5_Balcão, [Imprimir Copa6 Balcão] = @Imprimir_Copa6_Balcão, [Imprimir Copa7 Balcão] = @Imprimir_Copa7_Balcão, [Imprimir Copa8 Balcão] = @Imprimir_Copa8_Balcão, [Imprimir Copa9 Balcão] = @Imprimir_Copa9_Balcão, [Imprimir Copa10 Balcão] = @Imprimir_Copa10_Balcão, [MotivoCancelamentoTouchScreen] = @MotivoCancelamentoTouchScreen, [PedirAtendenteAgente] = @PedirAtendenteAgente, [Balcao Pedir Dados Consumidor ECF Recebimento] = @Balcao_Pedir_Dados_Consumidor_ECF_Recebimento
+UPDATE [Configurações Balcao] SET [Imprimir Bar Balcão] = @Imprimir_Bar_Balcão, [Imprimir Copa Balcão] = @Imprimir_Copa_Balcão, [Imprimir Copa2 Balcão] = @Imprimir_Copa2_Balcão, [Imprimir Copa3 Balcão] = @Imprimir_Copa3_Balcão, [Imprimir Cozinha Balcão] = @Imprimir_Cozinha_Balcão, [Gravar Cancelamentos Histórico F9 Balcão] = @Gravar_Cancelamentos_Histórico_F9_Balcão, [Pedir Senha Cancelamentos F8 Balcão] = @Pedir_Senha_Cancelamentos_F8_Balcão, [Perguntar Nomes Recebimento Balcão] = @Perguntar_Nomes_Recebimento_Balcão, [Balcao Imprimir Tickets1a1] = @Balcao_Imprimir_Tickets1a1, [Balcao Nao Usar Observacoes] = @Balcao_Nao_Usar_Observacoes, [Imprimir Todos Produtos no Relançamento] = @Imprimir_Todos_Produtos_no_Relançamento, [Imprimir Conferência de Produtos ao Suspender Balcão] = @Imprimir_Conferência_de_Produtos_ao_Suspender_Balcão, [Palavra Chave Ticket 1 a 1] = @Palavra_Chave_Ticket_1_a_1, [Bloquear Pedido Pendente] = @Bloquear_Pedido_Pendente, [Digitacao por Codigo no Touch] = @Digitacao_por_Codigo_no_Touch, [Imprimir Copa4 Balcão] = @Imprimir_Copa4_Balcão, [Imprimir Copa5 Balcão] = @Imprimir_Copa5_Balcão, [Imprimir Copa6 Balcão] = @Imprimir_Copa6_Balcão, [Imprimir Copa7 Balcão] = @Imprimir_Copa7_Balcão, [Imprimir Copa8 Balcão] = @Imprimir_Copa8_Balcão, [Imprimir Copa9 Balcão] = @Imprimir_Copa9_Balcão, [Imprimir Copa10 Balcão] = @Imprimir_Copa10_Balcão, [MotivoCancelamentoTouchScreen] = @MotivoCancelamentoTouchScreen, [PedirAtendenteAgente] = @PedirAtendenteAgente, [Balcao Pedir Dados Consumidor ECF Recebimento] = @Balcao_Pedir_Dados_Consumidor_ECF_Recebimento, [Pedir Senha Cancelamentos F9 Balcão] = @Pedir_Senha_Cancelamentos_Menos_Balcao
 GO
 CREATE PROCEDURE [Configuracao_Boqueta_Update]
 @Imprimir_Boqueta_Mesa bit = NULL,
@@ -7614,62 +7791,69 @@ CREATE PROCEDURE [Configuracao_Boqueta_Update]
 @Boqueta_Imprimir_Balcao_Fiscal_Copa9 varchar(255) = NULL,
 @Boqueta_Imprimir_Balcao_Fiscal_Copa10 varchar(255) = NULL
 AS
-UPDATE [Configurações Boqueta] SET [Imprimir Boqueta Mesa] = @Imprimir_Boqueta_Mesa, [Imprimir Boqueta Mesa Bar] = @Imprimir_Boqueta_Mesa_Bar, [Imprimir Boqueta Mesa Copa] = @Imprimir_Boqueta_Mesa_Copa, [Imprimir Boqueta Mesa Cozinha] = @Imprimir_Boqueta_Mesa_Cozinha, [Imprimir Boqueta Mesa Nenhum] = @Imprimir_Boqueta_Mesa_Nenhum, [Imprimir Boqueta Cartao] = @Imprimir_Boqueta_Cartao, [Imprimir Boqueta Cartao Bar] = @Imprimir_Boqueta_Cartao_Bar, [Imprimir Boqueta Cartao Copa] = @Imprimir_Boqueta_Cartao_Copa, [Imprimir Boqueta Cartao Cozinha] = @Imprimir_Boqueta_Cartao_Cozinha, [Imprimir Boqueta Cartao Nenhum] = @Imprimir_Boqueta_Cartao_Nenhum, [Imprimir Boqueta Balcao] = @Imprimir_Boqueta_Balcao, [Imprimir Boqueta Balcao Bar] = @Imprimir_Boqueta_Balcao_Bar, [Imprimir Boqueta Balcao Copa] = @Imprimir_Boqueta_Balcao_Copa, [Imprimir Boqueta Balcao Cozinha] = @Imprimir_Boqueta_Balcao_Cozinha, [Imprimir Boqueta Balcao Nenhum] = @Imprimir_Boqueta_Balcao_Nenhum, [Imprimir Boqueta Entrega] = @Imprimir_Boqueta_Entrega, [Imprimir Boqueta Entrega Bar] = @Imprimir_Boqueta_Entrega_Bar, [Imprimir Boqueta Entrega Copa] = @Imprimir_Boqueta_Entrega_Copa, [Imprimir Boqueta Entrega Cozinha] = @Imprimir_Boqueta_Entrega_Cozinha, [Imprimir Boqueta Entrega Nenhum] = @Imprimir_Boqueta_Entrega_Nenhum, [Imprimir Boqueta Balcao Fiscal] = @Imprimir_Boqueta_Balcao_Fiscal, [Imprimir Boqueta Balcao Fiscal Bar] = @Imprimir_Boqueta_Balcao_Fiscal_Bar, [Imprimir Boqueta Balcao Fiscal Copa] = @Imprimir_Boqueta_Balcao_Fiscal_Copa, [Imprimir Boqueta Balcao Fiscal Cozinha] = @Imprimir_Boqueta_Balcao_Fiscal_Cozinha, [Imprimir Boqueta Balcao Fiscal Nenhum] = @Imprimir_Boqueta_Balcao_Fiscal_Nenhum
+UPDATE [Configurações Boqueta] SET [Imprimir Boqueta Mesa] = @Imprimir_Boqueta_Mesa, [Imprimir Boqueta Mesa Bar] = @Imprimir_Boqueta_Mesa_Bar, [Imprimir Boqueta Mesa Copa] = @Imprimir_Boqueta_Mesa_Copa, [Imprimir Boqueta Mesa Cozinha] = @Imprimir_Boqueta_Mesa_Cozinha, [Imprimir Boqueta Mesa Nenhum] = @Imprimir_Boqueta_Mesa_Nenhum, [Imprimir Boqueta Cartao] = @Imprimir_Boqueta_Cartao, [Imprimir Boqueta Cartao Bar] = @Imprimir_Boqueta_Cartao_Bar, [Imprimir Boqueta Cartao Copa] = @Imprimir_Boqueta_Cartao_Copa, [Imprimir Boqueta Cartao Cozinha] = @Imprimir_Boqueta_Cartao_Cozinha, [Imprimir Boqueta Cartao Nenhum] = @Imprimir_Boqueta_Cartao_Nenhum, [Imprimir Boqueta Balcao] = @Imprimir_Boqueta_Balcao, [Imprimir Boqueta Balcao Bar] = @Imprimir_Boqueta_Balcao_Bar, [Imprimir Boqueta Balcao Copa] = @Imprimir_Boqueta_Balcao_Copa, [Imprimir Boqueta Balcao Cozinha] = @Imprimir_Boqueta_Balcao_Cozinha, [Imprimir Boqueta Balcao Nenhum] = @Imprimir_Boqueta_Balcao_Nenhum, [Imprimir Boqueta Entrega] = @Imprimir_Boqueta_Entrega, [Imprimir Boqueta Entrega Bar] = @Imprimir_Boqueta_Entrega_Bar, [Imprimir Boqueta Entrega Copa] = @Imprimir_Boqueta_Entrega_Copa, [Imprimir Boqueta Entrega Cozinha] = @Imprimir_Boqueta_Entrega_Cozinha, [Imprimir Boqueta Entrega Nenhum] = @Imprimir_Boqueta_Entrega_Nenhum, [Imprimir Boqueta Balcao Fiscal] = @Imprimir_Boqueta_Balcao_Fiscal, [Imprimir Boqueta Balcao Fiscal Bar] = @Imprimir_Boqueta_Balcao_Fiscal_Bar, [Imprimir Boqueta Balcao Fiscal Copa] = @Imprimir_Boqueta_Balcao_Fiscal_Copa, [Imprimir Boqueta Balcao Fiscal Cozinha] = @Imprimir_Boqueta_Balcao_Fiscal_Cozinha, [Imprimir Boqueta Balcao Fiscal Nenhum] = @Imprimir_Boqueta_Balcao_Fiscal_Nenhum, [Imprimir Boqueta Mesa Copa 2] = @Boqueta_Imprimir_Mesa_Copa2, [Imprimir Boqueta Mesa Copa 3] = @Boqueta_Imprimir_Mesa_Copa3, [Imprimir Boqueta Cartao Copa 2] = @Boqueta_Imprimir_Cartao_Copa2, [Imprimir Boqueta Cartao Copa 3] = @Boqueta_Imprimir_Cartao_Copa3, [Imprimir Boqueta Balcao Copa 2] = @Boqueta_Imprimir_Balcao_Copa2, [Imprimir Boqueta Balcao Copa 3] = @Boqueta_Imprimir_Balcao_Copa3, [Imprimir Boqueta Entrega Copa 2] = @Boqueta_Imprimir_Entrega_Copa2, [Imprimir Boqueta Entrega Copa 3] = @Boqueta_Imprimir_Entrega_Copa3, [Imprimir Boqueta Balcao Fiscal Copa 2] = @Boqueta_Imprimir_Balcao_Fiscal_Copa2, [Imprimir Boqueta Balcao Fiscal Copa 3] = @Boqueta_Imprimir_Balcao_Fiscal_Copa3, [Imprimir Boqueta Mesa Copa 4] = @Boqueta_Imprimir_Mesa_Copa4, [Imprimir Boqueta Mesa Copa 5] = @Boqueta_Imprimir_Mesa_Copa5, [Imprimir Boqueta Mesa Copa 6] = @Boqueta_Imprimir_Mesa_Copa6, [Imprimir Boqueta Mesa Copa 7] = @Boqueta_Imprimir_Mesa_Copa7, [Imprimir Boqueta Mesa Copa 8] = @Boqueta_Imprimir_Mesa_Copa8, [Imprimir Boqueta Mesa Copa 9] = @Boqueta_Imprimir_Mesa_Copa9, [Imprimir Boqueta Mesa Copa 10] = @Boqueta_Imprimir_Mesa_Copa10, [Imprimir Boqueta Cartao Copa 4] = @Boqueta_Imprimir_Cartao_Copa4, [Imprimir Boqueta Cartao Copa 5] = @Boqueta_Imprimir_Cartao_Copa5, [Imprimir Boqueta Cartao Copa 6] = @Boqueta_Imprimir_Cartao_Copa6, [Imprimir Boqueta Cartao Copa 7] = @Boqueta_Imprimir_Cartao_Copa7, [Imprimir Boqueta Cartao Copa 8] = @Boqueta_Imprimir_Cartao_Copa8, [Imprimir Boqueta Cartao Copa 9] = @Boqueta_Imprimir_Cartao_Copa9, [Imprimir Boqueta Cartao Copa 10] = @Boqueta_Imprimir_Cartao_Copa10, [Imprimir Boqueta Balcao Copa 4] = @Boqueta_Imprimir_Balcao_Copa4, [Imprimir Boqueta Balcao Copa 5] = @Boqueta_Imprimir_Balcao_Copa5, [Imprimir Boqueta Balcao Copa 6] = @Boqueta_Imprimir_Balcao_Copa6, [Imprimir Boqueta Balcao Copa 7] = @Boqueta_Imprimir_Balcao_Copa7, [Imprimir Boqueta Balcao Copa 8] = @Boqueta_Imprimir_Balcao_Copa8, [Imprimir Boqueta Balcao Copa 9] = @Boqueta_Imprimir_Balcao_Copa9, [Imprimir Boqueta Balcao Copa 10] = @Boqueta_Imprimir_Balcao_Copa10, [Imprimir Boqueta Entrega Copa 4] = @Boqueta_Imprimir_Entrega_Copa4, [Imprimir Boqueta Entrega Copa 5] = @Boqueta_Imprimir_Entrega_Copa5, [Imprimir Boqueta Entrega Copa 6] = @Boqueta_Imprimir_Entrega_Copa6, [Imprimir Boqueta Entrega Copa 7] = @Boqueta_Imprimir_Entrega_Copa7, [Imprimir Boqueta Entrega Copa 8] = @Boqueta_Imprimir_Entrega_Copa8, [Imprimir Boqueta Entrega Copa 9] = @Boqueta_Imprimir_Entrega_Copa9, [Imprimir Boqueta Entrega Copa 10] = @Boqueta_Imprimir_Entrega_Copa10, [Imprimir Boqueta Balcao Fiscal Copa 4] = @Boqueta_Imprimir_Balcao_Fiscal_Copa4, [Imprimir Boqueta Balcao Fiscal Copa 5] = @Boqueta_Imprimir_Balcao_Fiscal_Copa5, [Imprimir Boqueta Balcao Fiscal Copa 6] = @Boqueta_Imprimir_Balcao_Fiscal_Copa6, [Imprimir Boqueta Balcao Fiscal Copa 7] = @Boqueta_Imprimir_Balcao_Fiscal_Copa7, [Imprimir Boqueta Balcao Fiscal Copa 8] = @Boqueta_Imprimir_Balcao_Fiscal_Copa8, [Imprimir Boqueta Balcao Fiscal Copa 9] = @Boqueta_Imprimir_Balcao_Fiscal_Copa9, [Imprimir Boqueta Balcao Fiscal Copa 10] = @Boqueta_Imprimir_Balcao_Fiscal_Copa10
 GO
 CREATE PROCEDURE [Configuracao_Caixa_Update]
-@p1 varchar(255) = NULL,
-@Manter_Vendas_Local varchar(255) = NULL,
-@Baixar_Estoque_Local varchar(255) = NULL,
-@FTP varchar(255) = NULL,
-@Arquivo text = NULL,
-@Caixa_Imprimir_Conciliacao varchar(255) = NULL,
-@Caixa_Imprimir_Zera_Caixa varchar(255) = NULL,
-@Não_Visualizar_Fechamento varchar(255) = NULL,
-@Caixa_Imprimir_Fechamento_Reduzido varchar(255) = NULL,
-@Atualizar_Preço_de_Compra_na_Importação decimal(18,4) = NULL,
-@Caixa_Controle_Envio_Fechamento_Franquia varchar(255) = NULL,
-@Caixa_N_Fechamentos_Pendentes_Permitidos varchar(255) = NULL,
-@Imprimir_Detalhes_de_Assinadas varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Assinada varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Cortesia varchar(255) = NULL,
-@Imprimir_Detalhes_de_Contas_Canceladas varchar(255) = NULL,
-@Imprimir_Detalhes_de_Produtos_Cancelados varchar(255) = NULL,
-@Imprimir_Detalhes_de_Produtos_Vendidos varchar(255) = NULL,
-@Imprimir_Detalhes_de_Créditos varchar(255) = NULL,
-@Imprimir_Detalhes_de_Cupons_Recebidos varchar(255) = NULL,
-@Imprimir_Detalhes_de_Contas_Reimpressas varchar(255) = NULL,
-@Imprimir_Detalhes_de_Ticket_Medio varchar(255) = NULL,
-@Imprimir_Detalhes_de_Venda_Hora varchar(255) = NULL,
-@Copia_2_FTP varchar(255) = NULL,
-@Copia_3_FTP varchar(255) = NULL,
+@Configurado bit = NULL,
+@Manter_Vendas_Local bit = NULL,
+@Baixar_Estoque_Local bit = NULL,
+@FTP bit = NULL,
+@Arquivo bit = NULL,
+@Imprimir_Conciliacao bit = NULL,
+@Imprimir_Zera_Caixa bit = NULL,
+@Não_Visualizar_Fechamento bit = NULL,
+@Imprimir_Fechamento_Reduzido bit = NULL,
+@Atualizar_Preço_de_Compra_na_Importação bit = NULL,
+@Controle_Envio_Fechamento_Central bit = NULL,
+@N_Fechamentos_Pendentes_Permitidos int = NULL,
+@Imprimir_Detalhes_de_Sangrias bit = NULL,
+@Imprimir_Detalhes_de_Assinadas bit = NULL,
+@Imprimir_Detalhes_de_Cortesias bit = NULL,
+@Imprimir_Detalhes_de_Contas_Canceladas bit = NULL,
+@Imprimir_Detalhes_de_Produtos_Cancelados bit = NULL,
+@Imprimir_Detalhes_de_Produtos_Vendidos bit = NULL,
+@Imprimir_Detalhes_de_Créditos bit = NULL,
+@Imprimir_Detalhes_de_Cupons_Recebidos bit = NULL,
+@Imprimir_Detalhes_de_Contas_Reimpressas bit = NULL,
+@Imprimir_Detalhes_de_Ticket_Medio bit = NULL,
+@Imprimir_Detalhes_de_Venda_Hora bit = NULL,
+@Copia_2_FTP bit = NULL,
+@Copia_3_FTP bit = NULL,
 @Subdiretorio_FTP varchar(255) = NULL,
-@Copia_Subdiretorio_2_FTP varchar(255) = NULL,
-@Copia_Subdiretorio_3_FTP varchar(255) = NULL,
-@Imprimir_Detalhes_de_Produtos_Vendidos_Código int = NULL,
-@Caixa_Imprimir_Detalhes_Venda_Fornecedor varchar(255) = NULL,
-@Caixa_Imprimir_Detalhes_Venda_Setor varchar(255) = NULL,
-@Imprimir_Detalhes_de_Comissoes varchar(255) = NULL,
-@Caixa_Zera_Cupom varchar(255) = NULL,
-@ReclassProd varchar(255) = NULL,
-@Caixa_N_Fechamentos_Pendentes_Permitidos2 varchar(255) = NULL,
-@p36 varchar(255) = NULL,
-@FechamentoCaixaDia varchar(255) = NULL,
-@p38 varchar(255) = NULL,
-@Caixa_N_Maxima_Pendencia varchar(255) = NULL,
-@p40 varchar(255) = NULL,
-@p41 decimal(18,4) = NULL,
-@p42 decimal(18,4) = NULL,
+@Copia_Subdiretorio_2_FTP bit = NULL,
+@Copia_Subdiretorio_3_FTP bit = NULL,
+@Imprimir_Detalhes_de_Produtos_Vendidos_Código bit = NULL,
+@Imprimir_Detalhes_de_Produtos_Vendidos_Fornecedores bit = NULL,
+@Imprimir_Detalhes_de_Total_de_Vendas_por_Setor bit = NULL,
+@Imprimir_Detalhes_de_Comissoes bit = NULL,
+@Zerar_Numero_Cupom bit = NULL,
+@GeraNFeReclassProd bit = NULL,
+@Limite_Bloqueio_Abertura int = NULL,
+@Tipo_Bloqueio_Abertura int = NULL,
 @GerarArquivoFechamentoMDB bit = NULL
 AS
-UPDATE [Configurações Fechamento Caixa] SET [Manter Vendas Local] = @Manter_Vendas_Local, [Baixar Estoque Local] = @Baixar_Estoque_Local, [FTP] = @FTP, [Arquivo] = @Arquivo, [Não Visualizar Fechamento] = @Não_Visualizar_Fechamento, [Atualizar Preço de Compra na Importação] = @Atualizar_Preço_de_Compra_na_Importação, [Imprimir Detalhes de Assinadas] = @Imprimir_Detalhes_de_Assinadas, [Imprimir Detalhes de Contas Canceladas] = @Imprimir_Detalhes_de_Contas_Canceladas, [Imprimir Detalhes de Produtos Cancelados] = @Imprimir_Detalhes_de_Produtos_Cancelados, [Imprimir Detalhes de Produtos Vendidos] = @Imprimir_Detalhes_de_Produtos_Vendidos, [Imprimir Detalhes de Créditos] = @Imprimir_Detalhes_de_Créditos, [Imprimir Detalhes de Cupons Recebidos] = @Imprimir_Detalhes_de_Cupons_Recebidos, [Imprimir Detalhes de Contas Reimpressas] = @Imprimir_Detalhes_de_Contas_Reimpressas, [Imprimir Detalhes de Ticket Medio] = @Imprimir_Detalhes_de_Ticket_Medio, [Imprimir Detalhes de Venda Hora] = @Imprimir_Detalhes_de_Venda_Hora, [Copia 2 FTP] = @Copia_2_FTP, [Copia 3 FTP] = @Copia_3_FTP, [Subdiretorio FTP] = @Subdiretorio_FTP, [Copia Subdiretorio 2 FTP] = @Copia_Subdiretorio_2_FTP, [Copia Subdiretorio 3 FTP] = @Copia_Subdiretorio_3_FTP, [Imprimir Detalhes de Produtos Vendidos Código] = @Imprimir_Detalhes_de_Produtos_Vendidos_Código, [Imprimir Detalhes de Comissoes] = @Imprimir_Detalhes_de_Comissoes, [GerarArquivoFechamentoMDB] = @GerarArquivoFechamentoMDB
+-- unused: @Configurado (the screen always sends 1)
+-- the store's one settings row; @Limite_Bloqueio_Abertura, @Tipo_Bloqueio_Abertura: what blocks the till's opening while closings are not sent to the central
+-- (1: that many closings pending, 2: pending past that day of the month, 3: that many at most; 0, 0: no block)
+UPDATE [Configurações Fechamento Caixa] SET [Manter Vendas Local] = @Manter_Vendas_Local, [Baixar Estoque Local] = @Baixar_Estoque_Local, [FTP] = @FTP, [Arquivo] = @Arquivo,
+[Conciliação Caixa] = @Imprimir_Conciliacao, [Imprime Zera Caixa] = @Imprimir_Zera_Caixa, [Não Visualizar Fechamento] = @Não_Visualizar_Fechamento, [Reduzido] = @Imprimir_Fechamento_Reduzido,
+[Atualizar Preço de Compra na Importação] = @Atualizar_Preço_de_Compra_na_Importação, [Controle de Envio de Fechamento Para Central] = @Controle_Envio_Fechamento_Central,
+[Numero de Fechamentos Pendentes Permitido] = @N_Fechamentos_Pendentes_Permitidos, [Imprimir Detalhes de Sangrias] = @Imprimir_Detalhes_de_Sangrias, [Imprimir Detalhes de Assinadas] = @Imprimir_Detalhes_de_Assinadas,
+[Imprimir Detalhes de Cortesias] = @Imprimir_Detalhes_de_Cortesias, [Imprimir Detalhes de Contas Canceladas] = @Imprimir_Detalhes_de_Contas_Canceladas, [Imprimir Detalhes de Produtos Cancelados] = @Imprimir_Detalhes_de_Produtos_Cancelados,
+[Imprimir Detalhes de Produtos Vendidos] = @Imprimir_Detalhes_de_Produtos_Vendidos, [Imprimir Detalhes de Créditos] = @Imprimir_Detalhes_de_Créditos, [Imprimir Detalhes de Cupons Recebidos] = @Imprimir_Detalhes_de_Cupons_Recebidos,
+[Imprimir Detalhes de Contas Reimpressas] = @Imprimir_Detalhes_de_Contas_Reimpressas, [Imprimir Detalhes de Ticket Medio] = @Imprimir_Detalhes_de_Ticket_Medio, [Imprimir Detalhes de Venda Hora] = @Imprimir_Detalhes_de_Venda_Hora,
+[Copia 2 FTP] = @Copia_2_FTP, [Copia 3 FTP] = @Copia_3_FTP, [Subdiretorio FTP] = @Subdiretorio_FTP, [Copia Subdiretorio 2 FTP] = @Copia_Subdiretorio_2_FTP, [Copia Subdiretorio 3 FTP] = @Copia_Subdiretorio_3_FTP,
+[Imprimir Detalhes de Produtos Vendidos Código] = @Imprimir_Detalhes_de_Produtos_Vendidos_Código, [Imprimir Detalhes de Produtos Vendidos Fornecedores] = @Imprimir_Detalhes_de_Produtos_Vendidos_Fornecedores,
+[Imprimir Detalhes de Total de Vendas por Setor] = @Imprimir_Detalhes_de_Total_de_Vendas_por_Setor, [Imprimir Detalhes de Comissoes] = @Imprimir_Detalhes_de_Comissoes, [Zerar Numero Cupom] = @Zerar_Numero_Cupom,
+[GeraNFeReclassProd] = @GeraNFeReclassProd, [Limite Bloqueio Abertura] = @Limite_Bloqueio_Abertura, [Tipo Bloqueio Abertura] = @Tipo_Bloqueio_Abertura, [GerarArquivoFechamentoMDB] = @GerarArquivoFechamentoMDB
 GO
 CREATE PROCEDURE [Configuracao_Cartao_Update]
 @Cobrar_Consumação bit = NULL,
 @Valor_Consumação_Homem varchar(255) = NULL,
 @Valor_Consumação_Mulher varchar(255) = NULL,
-@Cartao_Limite varchar(255) = NULL,
+@Limite_Consumo varchar(255) = NULL,
 @Valor_Limite_Homem varchar(255) = NULL,
-@p6 decimal(18,4) = NULL,
+@Valor_Limite_Mulher decimal(18,4) = NULL,
 @Cadastro_de_Portaria int = NULL,
 @Necessário_Gerar_Cartões varchar(255) = NULL,
 @Ingresso_Obrigatório_Portaria int = NULL,
@@ -7684,8 +7868,8 @@ CREATE PROCEDURE [Configuracao_Cartao_Update]
 @Entregar_na_Mesa int = NULL,
 @Happy_Hour_Inicio varchar(255) = NULL,
 @Happy_Hour_Fim varchar(255) = NULL,
-@Cartao_Numeracao_Inicial varchar(255) = NULL,
-@Cartao_Numeracao_Final varchar(255) = NULL,
+@Numeracao_Cartao_Restrita_Inicio varchar(255) = NULL,
+@Numeracao_Cartao_Restrita_Fim varchar(255) = NULL,
 @Consumação_Individual_por_Cartão varchar(255) = NULL,
 @Foto_Portaria int = NULL,
 @Enter_Para_Agrupamento varchar(255) = NULL,
@@ -7698,22 +7882,23 @@ CREATE PROCEDURE [Configuracao_Cartao_Update]
 @Limpar_Cadastro_Portaria_no_Abatimento_Pré_Pago varchar(255) = NULL,
 @Imprimir_Conferência_no_Recebimento_Pré_Pago varchar(255) = NULL,
 @Busca_Por_Telefone_na_Portaria int = NULL,
-@Cartao_Ticket_1_a_1 varchar(255) = NULL,
+@Imprimir_Tickets_1_a_1_Cartao varchar(255) = NULL,
 @Happy_Hour_Ativado varchar(255) = NULL,
 @Controle_de_Menor_Idade int = NULL
 AS
-UPDATE [Configurações Cartão] SET [Cobrar Consumação] = @Cobrar_Consumação, [Valor Consumação Homem] = CAST(NULLIF(REPLACE(@Valor_Consumação_Homem, ',', '.'), '') AS decimal(18,4)), [Valor Consumação Mulher] = CAST(NULLIF(REPLACE(@Valor_Consumação_Mulher, ',', '.'), '') AS decimal(18,4)), [Valor Limite Homem] = CAST(NULLIF(REPLACE(@Valor_Limite_Homem, ',', '.'), '') AS decimal(18,4)), [Cadastro de Portaria] = @Cadastro_de_Portaria, [Necessário Gerar Cartões] = @Necessário_Gerar_Cartões, [Ingresso Obrigatório Portaria] = @Ingresso_Obrigatório_Portaria, [Gerar Cartão Automático] = @Gerar_Cartão_Automático, [Liberar Micro Terminal] = @Liberar_Micro_Terminal, [Exibir Nomes Recebimento] = @Exibir_Nomes_Recebimento, [Bloquear Cartão Após Venda] = @Bloquear_Cartão_Após_Venda, [Cadastrar Mala Direta] = @Cadastrar_Mala_Direta, [Não Cobrar Serviço Abaixo Consumação] = @Não_Cobrar_Serviço_Abaixo_Consumação, [Não Exibir Total Cartão] = @Não_Exibir_Total_Cartão, [Entrar Mapa Sem Perguntar] = @Entrar_Mapa_Sem_Perguntar, [Entregar na Mesa] = @Entregar_na_Mesa, [Happy Hour Inicio] = @Happy_Hour_Inicio, [Happy Hour Fim] = @Happy_Hour_Fim, [Consumação Individual por Cartão] = @Consumação_Individual_por_Cartão, [Foto Portaria] = @Foto_Portaria, [Enter Para Agrupamento] = @Enter_Para_Agrupamento, [Imprimir Free Pass] = @Imprimir_Free_Pass, [Palavra Chave Free Pass] = @Palavra_Chave_Free_Pass, [RG Obrigatório Portaria] = @RG_Obrigatório_Portaria, [Cobrar Serviço Sobre Consumação Mínima] = @Cobrar_Serviço_Sobre_Consumação_Mínima, [Imprimir Nome Cliente no Ponto Produção] = @Imprimir_Nome_Cliente_no_Ponto_Produção, [Cartão Pré Pago] = @Cartão_Pré_Pago, [Limpar Cadastro Portaria no Abatimento Pré Pago] = @Limpar_Cadastro_Portaria_no_Abatimento_Pré_Pago, [Imprimir Conferência no Recebimento Pré Pago] = @Imprimir_Conferência_no_Recebimento_Pré_Pago, [Busca Por Telefone na Portaria] = @Busca_Por_Telefone_na_Portaria, [Happy Hour Ativado] = @Happy_Hour_Ativado, [Controle de Menor Idade] = @Controle_de_Menor_Idade
+-- the store's one settings row
+UPDATE [Configurações Cartão] SET [Cobrar Consumação] = @Cobrar_Consumação, [Valor Consumação Homem] = CAST(NULLIF(REPLACE(@Valor_Consumação_Homem, ',', '.'), '') AS decimal(18,4)), [Valor Consumação Mulher] = CAST(NULLIF(REPLACE(@Valor_Consumação_Mulher, ',', '.'), '') AS decimal(18,4)), [Valor Limite Homem] = CAST(NULLIF(REPLACE(@Valor_Limite_Homem, ',', '.'), '') AS decimal(18,4)), [Cadastro de Portaria] = @Cadastro_de_Portaria, [Necessário Gerar Cartões] = @Necessário_Gerar_Cartões, [Ingresso Obrigatório Portaria] = @Ingresso_Obrigatório_Portaria, [Gerar Cartão Automático] = @Gerar_Cartão_Automático, [Liberar Micro Terminal] = @Liberar_Micro_Terminal, [Exibir Nomes Recebimento] = @Exibir_Nomes_Recebimento, [Bloquear Cartão Após Venda] = @Bloquear_Cartão_Após_Venda, [Cadastrar Mala Direta] = @Cadastrar_Mala_Direta, [Não Cobrar Serviço Abaixo Consumação] = @Não_Cobrar_Serviço_Abaixo_Consumação, [Não Exibir Total Cartão] = @Não_Exibir_Total_Cartão, [Entrar Mapa Sem Perguntar] = @Entrar_Mapa_Sem_Perguntar, [Entregar na Mesa] = @Entregar_na_Mesa, [Happy Hour Inicio] = @Happy_Hour_Inicio, [Happy Hour Fim] = @Happy_Hour_Fim, [Consumação Individual por Cartão] = @Consumação_Individual_por_Cartão, [Foto Portaria] = @Foto_Portaria, [Enter Para Agrupamento] = @Enter_Para_Agrupamento, [Imprimir Free Pass] = @Imprimir_Free_Pass, [Palavra Chave Free Pass] = @Palavra_Chave_Free_Pass, [RG Obrigatório Portaria] = @RG_Obrigatório_Portaria, [Cobrar Serviço Sobre Consumação Mínima] = @Cobrar_Serviço_Sobre_Consumação_Mínima, [Imprimir Nome Cliente no Ponto Produção] = @Imprimir_Nome_Cliente_no_Ponto_Produção, [Cartão Pré Pago] = @Cartão_Pré_Pago, [Limpar Cadastro Portaria no Abatimento Pré Pago] = @Limpar_Cadastro_Portaria_no_Abatimento_Pré_Pago, [Imprimir Conferência no Recebimento Pré Pago] = @Imprimir_Conferência_no_Recebimento_Pré_Pago, [Busca Por Telefone na Portaria] = @Busca_Por_Telefone_na_Portaria, [Happy Hour Ativado] = @Happy_Hour_Ativado, [Limite Consumo] = @Limite_Consumo, [Valor Limite Mulher] = @Valor_Limite_Mulher, [Numeracão Cartão Restrita Inicio] = @Numeracao_Cartao_Restrita_Inicio, [Numeração Cartão Restrita Fim] = @Numeracao_Cartao_Restrita_Fim, [Imprimir Tickets 1 a 1 Cartão] = @Imprimir_Tickets_1_a_1_Cartao, [Controle de Menor Idade] = @Controle_de_Menor_Idade
 GO
 CREATE PROCEDURE [Configuracao_Compras_Update]
-@Compras_Endereco_Email varchar(255) = NULL,
+@Email varchar(255) = NULL,
 @Nome_do_Email varchar(255) = NULL,
-@Compras_Servidor_SMTP varchar(255) = NULL,
+@Servidor_SMTP varchar(255) = NULL,
 @Enviar_Pedido_Email bit = NULL,
-@Compras_SMTPUsuario varchar(255) = NULL,
-@Compras_SMTPSenha varchar(255) = NULL,
+@Usuario_SMTP varchar(255) = NULL,
+@Senha_SMTP varchar(255) = NULL,
 @Atualizar_Custo_dos_Produtos_Compostos decimal(18,4) = NULL
 AS
-UPDATE [Configurações Compras] SET [Nome do Email] = @Nome_do_Email, [Enviar Pedido Email] = @Enviar_Pedido_Email, [Atualizar Custo dos Produtos Compostos] = @Atualizar_Custo_dos_Produtos_Compostos
+UPDATE [Configurações Compras] SET [Nome do Email] = @Nome_do_Email, [Enviar Pedido Email] = @Enviar_Pedido_Email, [Atualizar Custo dos Produtos Compostos] = @Atualizar_Custo_dos_Produtos_Compostos, [e-mail] = @Email, [smtp] = @Servidor_SMTP, [smtp Usuario] = @Usuario_SMTP, [smtp Senha] = @Senha_SMTP
 GO
 CREATE PROCEDURE [Configuracao_Contas_Update]
 @Imprimir_Comprovante_Pagamento varchar(255) = NULL,
@@ -7729,37 +7914,38 @@ CREATE PROCEDURE [Configuracao_Contas_Update]
 @Exibir_Mensagem_Troco varchar(255) = NULL,
 @Imprimir_Via_Cliente_Conta_Assinada varchar(255) = NULL,
 @Pedir_Dados_Cheque varchar(255) = NULL,
-@Conta_Imprimir_Total_Pessoa varchar(255) = NULL,
+@Imprimir_Divisao_Conta varchar(255) = NULL,
 @Número_Pessoas_Padrão_Conta int = NULL,
 @Contra_Vale_Obrigatório varchar(255) = NULL,
 @Valor_Mínimo_Contra_Vale varchar(255) = NULL,
 @Máximo_Valor_Repique varchar(255) = NULL,
-@Conta_Msg_Promocional1 varchar(255) = NULL,
-@Conta_Msg_Promocional2 varchar(255) = NULL,
-@Conta_Msg_Promocional3 varchar(255) = NULL,
+@Mensagem_Promocional_Linha_1 varchar(255) = NULL,
+@Mensagem_Promocional_Linha_2 varchar(255) = NULL,
+@Mensagem_Promocional_Linha_3 varchar(255) = NULL,
 @Não_Permitir_Fechamento_F4 varchar(255) = NULL,
 @Não_Permitir_Fechamento_F5 varchar(255) = NULL,
 @Pedir_Senha_Reabertura_de_Conta varchar(255) = NULL,
 @Exibir_Primeiro_Pedido varchar(255) = NULL,
-@Conta_Imprimir_Tempo_Permanencia varchar(255) = NULL,
-@Conta_Senha_Para_Receber_Valor_Abaixo_Total varchar(255) = NULL,
-@Conta_Asterisco_Finaliza varchar(255) = NULL,
+@Imprimir_Tempo_Permanencia varchar(255) = NULL,
+@Senha_Para_Receber_Sem_Servico varchar(255) = NULL,
+@Asterisco_Recebe varchar(255) = NULL,
 @Imprime_Produto_2_Linhas varchar(255) = NULL,
 @Imprime_Cupom_Como_Senha_Expandido varchar(255) = NULL,
 @Imprime_Observacao_do_Produto varchar(255) = NULL,
-@Conta_Identificar_Consumidor varchar(255) = NULL,
+@Identifica_Consumidor varchar(255) = NULL,
 @Texto_Identifica_Consumidor varchar(255) = NULL,
 @Alertar_Repique_Dinheiro varchar(255) = NULL,
-@EndProcon varchar(255) = NULL,
-@EndAlerj varchar(255) = NULL,
-@TelProcon varchar(255) = NULL,
-@TelAlerj varchar(255) = NULL,
+@EnderecoProcon varchar(255) = NULL,
+@EnderecoAlerj varchar(255) = NULL,
+@TelefoneProcon varchar(255) = NULL,
+@TelefoneAlerj varchar(255) = NULL,
 @PerguntarDesejaImprimirProdutosPontoProducao varchar(255) = NULL,
 @ImprimeHoraConferenciaProduto bit = NULL,
 @ImprimirValoresConferenciaConta decimal(18,4) = NULL,
 @ImprimirSomenteNomeESaldoParaRecebimentoAssinada varchar(255) = NULL
 AS
-UPDATE [Configurações Conta] SET [Imprimir Comprovante Pagamento] = @Imprimir_Comprovante_Pagamento, [Permitir Receber Sem Imprimir Produtos] = @Permitir_Receber_Sem_Imprimir_Produtos, [Permitir Receber Sem Imprimir Conferência] = @Permitir_Receber_Sem_Imprimir_Conferência, [Imprimir Frase Serviço Não Obrigatório] = @Imprimir_Frase_Serviço_Não_Obrigatório, [Imprimir Produtos Preço Zero] = @Imprimir_Produtos_Preço_Zero, [Exibir Frações na Conta] = @Exibir_Frações_na_Conta, [Fechar Conta  Operador] = @Fechar_Conta_Operador, [Exibir Todos Atendentes na Conta] = @Exibir_Todos_Atendentes_na_Conta, [Senha para Fechar F6] = @Senha_para_Fechar_F6, [Exibir Tempo Permanência] = @Exibir_Tempo_Permanência, [Exibir Mensagem Troco] = @Exibir_Mensagem_Troco, [Imprimir Via Cliente Conta Assinada] = @Imprimir_Via_Cliente_Conta_Assinada, [Pedir Dados Cheque] = @Pedir_Dados_Cheque, [Contra Vale Obrigatório] = @Contra_Vale_Obrigatório, [Valor Mínimo Contra Vale] = CAST(NULLIF(REPLACE(@Valor_Mínimo_Contra_Vale, ',', '.'), '') AS decimal(18,4)), [Máximo Valor Repique] = CAST(NULLIF(REPLACE(@Máximo_Valor_Repique, ',', '.'), '') AS decimal(18,4)), [Não Permitir Fechamento F4] = @Não_Permitir_Fechamento_F4, [Não Permitir Fechamento F5] = @Não_Permitir_Fechamento_F5, [Pedir Senha Reabertura de Conta] = @Pedir_Senha_Reabertura_de_Conta, [Exibir Primeiro Pedido] = @Exibir_Primeiro_Pedido, [Imprime Produto 2 Linhas] = @Imprime_Produto_2_Linhas, [Imprime Cupom Como Senha Expandido] = @Imprime_Cupom_Como_Senha_Expandido, [Imprime Observacao do Produto] = @Imprime_Observacao_do_Produto, [Texto Identifica Consumidor] = @Texto_Identifica_Consumidor, [Alertar Repique Dinheiro] = @Alertar_Repique_Dinheiro, [PerguntarDesejaImprimirProdutosPontoProducao] = @PerguntarDesejaImprimirProdutosPontoProducao, [ImprimirValoresConferenciaConta] = @ImprimirValoresConferenciaConta, [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] = @ImprimirSomenteNomeESaldoParaRecebimentoAssinada, [Número Pessoas Padrão Conta] = @Número_Pessoas_Padrão_Conta
+-- the store's one settings row
+UPDATE [Configurações Conta] SET [Imprimir Comprovante Pagamento] = @Imprimir_Comprovante_Pagamento, [Permitir Receber Sem Imprimir Produtos] = @Permitir_Receber_Sem_Imprimir_Produtos, [Permitir Receber Sem Imprimir Conferência] = @Permitir_Receber_Sem_Imprimir_Conferência, [Imprimir Frase Serviço Não Obrigatório] = @Imprimir_Frase_Serviço_Não_Obrigatório, [Imprimir Produtos Preço Zero] = @Imprimir_Produtos_Preço_Zero, [Exibir Frações na Conta] = @Exibir_Frações_na_Conta, [Fechar Conta  Operador] = @Fechar_Conta_Operador, [Exibir Todos Atendentes na Conta] = @Exibir_Todos_Atendentes_na_Conta, [Senha para Fechar F6] = @Senha_para_Fechar_F6, [Exibir Tempo Permanência] = @Exibir_Tempo_Permanência, [Exibir Mensagem Troco] = @Exibir_Mensagem_Troco, [Imprimir Via Cliente Conta Assinada] = @Imprimir_Via_Cliente_Conta_Assinada, [Pedir Dados Cheque] = @Pedir_Dados_Cheque, [Contra Vale Obrigatório] = @Contra_Vale_Obrigatório, [Valor Mínimo Contra Vale] = CAST(NULLIF(REPLACE(@Valor_Mínimo_Contra_Vale, ',', '.'), '') AS decimal(18,4)), [Máximo Valor Repique] = CAST(NULLIF(REPLACE(@Máximo_Valor_Repique, ',', '.'), '') AS decimal(18,4)), [Não Permitir Fechamento F4] = @Não_Permitir_Fechamento_F4, [Não Permitir Fechamento F5] = @Não_Permitir_Fechamento_F5, [Pedir Senha Reabertura de Conta] = @Pedir_Senha_Reabertura_de_Conta, [Exibir Primeiro Pedido] = @Exibir_Primeiro_Pedido, [Imprime Produto 2 Linhas] = @Imprime_Produto_2_Linhas, [Imprime Cupom Como Senha Expandido] = @Imprime_Cupom_Como_Senha_Expandido, [Imprime Observacao do Produto] = @Imprime_Observacao_do_Produto, [Texto Identifica Consumidor] = @Texto_Identifica_Consumidor, [Alertar Repique Dinheiro] = @Alertar_Repique_Dinheiro, [PerguntarDesejaImprimirProdutosPontoProducao] = @PerguntarDesejaImprimirProdutosPontoProducao, [ImprimirValoresConferenciaConta] = @ImprimirValoresConferenciaConta, [ImprimirSomenteNomeESaldoParaRecebimentoAssinada] = @ImprimirSomenteNomeESaldoParaRecebimentoAssinada, [Número Pessoas Padrão Conta] = @Número_Pessoas_Padrão_Conta, [Imprimir Divisão Conta] = @Imprimir_Divisao_Conta, [Mensagem Promocional Linha 1] = @Mensagem_Promocional_Linha_1, [Mensagem Promocional Linha 2] = @Mensagem_Promocional_Linha_2, [Mensagem Promocional Linha 3] = @Mensagem_Promocional_Linha_3, [Imprimir Tempo Permanência] = @Imprimir_Tempo_Permanencia, [Senha Para Receber Sem Serviço] = @Senha_Para_Receber_Sem_Servico, [Asterisco Recebe] = @Asterisco_Recebe, [Identifica Consumidor] = @Identifica_Consumidor, [EnderecoProcon] = @EnderecoProcon, [EnderecoAlerj] = @EnderecoAlerj, [TelefoneProcon] = @TelefoneProcon, [TelefoneAlerj] = @TelefoneAlerj, [ImprimeHoraConferenciaProduto] = @ImprimeHoraConferenciaProduto
 GO
 CREATE PROCEDURE [Configuracao_Controles_Update]
 @Não_Usar_Tela_Mesas bit = NULL,
@@ -7769,38 +7955,36 @@ CREATE PROCEDURE [Configuracao_Controles_Update]
 @Controle_de_Fidelidade int = NULL,
 @Exibir_Mensagem_Pendura_Bloqueada_Delivery bit = NULL,
 @Usar_Busca_de_Cliente_por_Loja bit = NULL,
-@Controle_Usar_Copa_4 varchar(255) = NULL,
-@Controle_Usar_Copa_5 varchar(255) = NULL,
-@Controle_Usar_Copa_6 varchar(255) = NULL,
-@Controle_Usar_Copa_7 varchar(255) = NULL,
-@Controle_Usar_Copa_8 varchar(255) = NULL,
-@Controle_Usar_Copa_9 varchar(255) = NULL,
-@Controle_Usar_Copa_10 varchar(255) = NULL,
+@Habilita_Copa_4 varchar(255) = NULL,
+@Habilita_Copa_5 varchar(255) = NULL,
+@Habilita_Copa_6 varchar(255) = NULL,
+@Habilita_Copa_7 varchar(255) = NULL,
+@Habilita_Copa_8 varchar(255) = NULL,
+@Habilita_Copa_9 varchar(255) = NULL,
+@Habilita_Copa_10 varchar(255) = NULL,
 @Copia_Dados_Local varchar(255) = NULL,
 @Fornecedor_Obrigatório_no_Cadastro_de_Produtos varchar(255) = NULL,
 @Permitir_Alterar_Preço_Compra_Produto_Composto decimal(18,4) = NULL,
 @senha_teclado_virtual int = NULL,
 @contabilizar_ticket_medio_produto decimal(18,4) = NULL,
 @ticket_medio_na_tela decimal(18,4) = NULL,
-@HoraInicioInventarioSPED varchar(255) = NULL,
+@Hora_Inicio_Inventario_SPED varchar(255) = NULL,
 @GeraBlocoHMensal varchar(255) = NULL,
 @GeraBlocoHFev varchar(255) = NULL,
 @Solicitar_Sangria bit = NULL,
 @Valor_Sangria varchar(255) = NULL,
-@Controle_NFe_Reclassificacao_Caixa varchar(255) = NULL,
-@RegiaoObrigatoria varchar(255) = NULL,
+@NFe_Reclassificacao_Caixa varchar(255) = NULL,
+@Obrigatoriedade_Regiao varchar(255) = NULL,
 @Bloqueio_Vendas varchar(255) = NULL,
 @Bloqueio_Pedido_Vendas varchar(255) = NULL,
 @Bloqueio_Balcao varchar(255) = NULL,
-@Controle_Antec_dias_PV varchar(255) = NULL,
-@Controle_Antec_dias_PV2 varchar(255) = NULL,
-@Controle_Nao_Usar_Orcamento varchar(255) = NULL,
-@Controle_Nao_Usar_PedidoVenda varchar(255) = NULL,
+@Antecedencia_Dias_PV varchar(255) = NULL,
+@Dias_Antecedencia_PV varchar(255) = NULL,
+@Nao_Usar_Orcamento varchar(255) = NULL,
+@Nao_Usar_Pedido_Venda varchar(255) = NULL,
 @LancarDespedicioCancelamentoItem varchar(255) = NULL,
 @BaixarDespedicioFechamentoCaixa bit = NULL,
-@NULL varchar(255) = NULL,
-@Booleano bit = NULL,
-@Booleano2 bit = NULL,
+@Impressao_Cotacao_Vendas_ECF bit = NULL,
 @Teclado_Virtual_Para_Buscar_Cliente_Assinada int = NULL,
 @Adicionar_Cliente_Assinada_com_Tecla_Enter int = NULL,
 @Receber_Com_Enter_telas_Touch varchar(255) = NULL,
@@ -7808,10 +7992,11 @@ CREATE PROCEDURE [Configuracao_Controles_Update]
 @EntradaMercadoriaBaixarXMLNFe varchar(255) = NULL,
 @EntradaMercadoriaValidarNFeOnline varchar(255) = NULL
 AS
-UPDATE [Configurações Controles] SET [Não Usar Tela Mesas] = @Não_Usar_Tela_Mesas, [Não Usar Tela Cartão] = @Não_Usar_Tela_Cartão, [Não Usar Tela Balcão] = @Não_Usar_Tela_Balcão, [Não Usar Tela Delivery] = @Não_Usar_Tela_Delivery, [Exibir Mensagem Pendura Bloqueada Delivery] = @Exibir_Mensagem_Pendura_Bloqueada_Delivery, [Usar Busca de Cliente por Loja] = @Usar_Busca_de_Cliente_por_Loja, [Copia Dados Local] = @Copia_Dados_Local, [Fornecedor Obrigatório no Cadastro de Produtos] = @Fornecedor_Obrigatório_no_Cadastro_de_Produtos, [Permitir Alterar Preço Compra Produto Composto] = @Permitir_Alterar_Preço_Compra_Produto_Composto, [senha_teclado_virtual] = @senha_teclado_virtual, [contabilizar_ticket_medio_produto] = @contabilizar_ticket_medio_produto, [ticket_medio_na_tela] = @ticket_medio_na_tela, [GeraBlocoHMensal] = @GeraBlocoHMensal, [GeraBlocoHFev] = @GeraBlocoHFev, [Solicitar_Sangria] = @Solicitar_Sangria, [Valor_Sangria] = CAST(NULLIF(REPLACE(@Valor_Sangria, ',', '.'), '') AS decimal(18,4)), [LancarDespedicioCancelamentoItem] = @LancarDespedicioCancelamentoItem, [BaixarDespedicioFechamentoCaixa] = @BaixarDespedicioFechamentoCaixa, [Teclado_Virtual_Para_Buscar_Cliente_Assinada] = @Teclado_Virtual_Para_Buscar_Cliente_Assinada, [Adicionar_Cliente_Assinada_com_Tecla_Enter] = @Adicionar_Cliente_Assinada_com_Tecla_Enter, [Receber_Com_Enter_telas_Touch] = @Receber_Com_Enter_telas_Touch, [ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal] = @ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal, [Controle de Fidelidade] = @Controle_de_Fidelidade
+-- the store's one settings row; @Impressao_Cotacao_Vendas_ECF: how a sales quote prints (NULL ask, 0 common printer, 1 ECF)
+UPDATE [Configurações Controles] SET [Não Usar Tela Mesas] = @Não_Usar_Tela_Mesas, [Não Usar Tela Cartão] = @Não_Usar_Tela_Cartão, [Não Usar Tela Balcão] = @Não_Usar_Tela_Balcão, [Não Usar Tela Delivery] = @Não_Usar_Tela_Delivery, [Exibir Mensagem Pendura Bloqueada Delivery] = @Exibir_Mensagem_Pendura_Bloqueada_Delivery, [Usar Busca de Cliente por Loja] = @Usar_Busca_de_Cliente_por_Loja, [Copia Dados Local] = @Copia_Dados_Local, [Fornecedor Obrigatório no Cadastro de Produtos] = @Fornecedor_Obrigatório_no_Cadastro_de_Produtos, [Permitir Alterar Preço Compra Produto Composto] = @Permitir_Alterar_Preço_Compra_Produto_Composto, [senha_teclado_virtual] = @senha_teclado_virtual, [contabilizar_ticket_medio_produto] = @contabilizar_ticket_medio_produto, [ticket_medio_na_tela] = @ticket_medio_na_tela, [GeraBlocoHMensal] = @GeraBlocoHMensal, [GeraBlocoHFev] = @GeraBlocoHFev, [Solicitar_Sangria] = @Solicitar_Sangria, [Valor_Sangria] = CAST(NULLIF(REPLACE(@Valor_Sangria, ',', '.'), '') AS decimal(18,4)), [LancarDespedicioCancelamentoItem] = @LancarDespedicioCancelamentoItem, [BaixarDespedicioFechamentoCaixa] = @BaixarDespedicioFechamentoCaixa, [Teclado_Virtual_Para_Buscar_Cliente_Assinada] = @Teclado_Virtual_Para_Buscar_Cliente_Assinada, [Adicionar_Cliente_Assinada_com_Tecla_Enter] = @Adicionar_Cliente_Assinada_com_Tecla_Enter, [Receber_Com_Enter_telas_Touch] = @Receber_Com_Enter_telas_Touch, [ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal] = @ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal, [Controle de Fidelidade] = @Controle_de_Fidelidade, [Habilita Copa 4] = @Habilita_Copa_4, [Habilita Copa 5] = @Habilita_Copa_5, [Habilita Copa 6] = @Habilita_Copa_6, [Habilita Copa 7] = @Habilita_Copa_7, [Habilita Copa 8] = @Habilita_Copa_8, [Habilita Copa 9] = @Habilita_Copa_9, [Habilita Copa 10] = @Habilita_Copa_10, [hora_inicio_inventario_SPED] = CASE WHEN ISNULL(@Hora_Inicio_Inventario_SPED, '') = '' THEN NULL WHEN @Hora_Inicio_Inventario_SPED LIKE '%/%' OR @Hora_Inicio_Inventario_SPED LIKE '%-%' THEN CAST(@Hora_Inicio_Inventario_SPED AS datetime) ELSE CAST('1900-01-01 ' + @Hora_Inicio_Inventario_SPED AS datetime) END, [NFe Reclassificacao Caixa] = @NFe_Reclassificacao_Caixa, [Obrigatoriedade_Regiao] = @Obrigatoriedade_Regiao, [Bloqueio Vendas] = @Bloqueio_Vendas, [Bloqueio Pedido Vendas] = @Bloqueio_Pedido_Vendas, [Bloqueio Balcao] = @Bloqueio_Balcao, [Antecedencia Dias PV] = @Antecedencia_Dias_PV, [Dias Antecedencia PV] = CAST(NULLIF(@Dias_Antecedencia_PV, '') AS int), [Nao Usar Orcamento] = @Nao_Usar_Orcamento, [Nao Usar Pedido Venda] = @Nao_Usar_Pedido_Venda, [Impressao Cotacao Vendas ECF] = @Impressao_Cotacao_Vendas_ECF, [EntradaMercadoriaBaixarXMLNFe] = @EntradaMercadoriaBaixarXMLNFe, [EntradaMercadoriaValidarNFeOnline] = @EntradaMercadoriaValidarNFeOnline
 GO
 CREATE PROCEDURE [Configuracao_Entregas_Update]
-@Entrega_Taxa decimal(18,4) = NULL,
+@Taxa_Entrega decimal(18,4) = NULL,
 @Taxa_Entrega_Porcentagem decimal(18,4) = NULL,
 @Habilitar_Entrega_Programada bit = NULL,
 @Imprimir_Dados_Cliente_no_Pedido bit = NULL,
@@ -7819,36 +8004,38 @@ CREATE PROCEDURE [Configuracao_Entregas_Update]
 @Tempo_Limite_Padrão decimal(18,4) = NULL,
 @Muda_Cor_Faltando_Quanto_para_Padrão decimal(18,4) = NULL,
 @Muda_Cor_Faltando_Quanto_para_Hora_Combinada decimal(18,4) = NULL,
-@Entregas_Indentificador_Modelo varchar(255) = NULL,
-@Entregas_Identificador_Porta varchar(255) = NULL,
+@Identificador_de_Chamadas varchar(255) = NULL,
+@Serial_Identificador varchar(255) = NULL,
 @Imprimir_Comprovante_Troco_no_Caixa bit = NULL,
 @Usar_Cadastro_de_Ruas_e_CEP bit = NULL,
 @Imprimir_Todos_Produtos_no_Relançamento bit = NULL,
 @Usar_Controle_de_Tempo_de_Pedidos bit = NULL,
-@Entrega_Nao_Imprimir_Cupom_Entregador varchar(255) = NULL,
+@Nao_Imprimir_Cupom_Entregador varchar(255) = NULL,
 @Habilitar_Pedido_em_Espera bit = NULL,
-@Entrega_Solicitar_Operador varchar(255) = NULL,
-@NumeroEntregaPadrao decimal(18,4) = NULL,
+@Pedir_Operador varchar(255) = NULL,
+@Quantidade_Taxa_Entrega_Padrao decimal(18,4) = NULL,
 @Taxa_de_Entrega_por_Quantidade decimal(18,4) = NULL,
 @Usar_Central_de_Entregas bit = NULL,
-@Entrega_Central_Entega varchar(255) = NULL,
+@Esta_e_a_Central varchar(255) = NULL,
 @Numero_Loja_Central int = NULL,
 @Alerta_Historico_Cliente varchar(255) = NULL,
 @Avisar_Cliente_Inativo bit = NULL,
 @Nº_Dias_Cliente_Inativo int = NULL,
 @Avisar_Aniversariante_do_Mes int = NULL,
-@EP_Sinal decimal(18,4) = NULL,
-@EP_MSG varchar(255) = NULL,
+@EP_Sinal_Minimo_Obrigatorio decimal(18,4) = NULL,
+@EP_Msg_Cupom_Cliente varchar(255) = NULL,
 @Imprimir_Conferencia_Finalizacao bit = NULL,
 @Imprimir_Conferencia_Expedicao_Pedido bit = NULL
 AS
-UPDATE [Configurações Entrega] SET [Taxa Entrega Porcentagem] = @Taxa_Entrega_Porcentagem, [Habilitar Entrega Programada] = @Habilitar_Entrega_Programada, [Imprimir Dados Cliente no Pedido] = @Imprimir_Dados_Cliente_no_Pedido, [Imprimir Cupom na Expedição] = @Imprimir_Cupom_na_Expedição, [Tempo Limite Padrão] = @Tempo_Limite_Padrão, [Muda Cor Faltando Quanto para Padrão] = @Muda_Cor_Faltando_Quanto_para_Padrão, [Muda Cor Faltando Quanto para Hora Combinada] = @Muda_Cor_Faltando_Quanto_para_Hora_Combinada, [Imprimir Comprovante Troco no Caixa] = @Imprimir_Comprovante_Troco_no_Caixa, [Usar Cadastro de Ruas e CEP] = @Usar_Cadastro_de_Ruas_e_CEP, [Imprimir Todos Produtos no Relançamento] = @Imprimir_Todos_Produtos_no_Relançamento, [Usar Controle de Tempo de Pedidos] = @Usar_Controle_de_Tempo_de_Pedidos, [Habilitar Pedido em Espera] = @Habilitar_Pedido_em_Espera, [Taxa de Entrega por Quantidade] = @Taxa_de_Entrega_por_Quantidade, [Usar Central de Entregas] = @Usar_Central_de_Entregas, [Alerta Historico Cliente] = @Alerta_Historico_Cliente, [Avisar Cliente Inativo] = @Avisar_Cliente_Inativo, [Avisar Aniversariante do Mes] = @Avisar_Aniversariante_do_Mes, [Imprimir_Conferencia_Finalizacao] = @Imprimir_Conferencia_Finalizacao, [Imprimir_Conferencia_Expedicao_Pedido] = @Imprimir_Conferencia_Expedicao_Pedido, [Numero Loja Central] = @Numero_Loja_Central, [Nº Dias Cliente Inativo] = @Nº_Dias_Cliente_Inativo
+-- the store's one settings row
+UPDATE [Configurações Entrega] SET [Taxa Entrega Porcentagem] = @Taxa_Entrega_Porcentagem, [Habilitar Entrega Programada] = @Habilitar_Entrega_Programada, [Imprimir Dados Cliente no Pedido] = @Imprimir_Dados_Cliente_no_Pedido, [Imprimir Cupom na Expedição] = @Imprimir_Cupom_na_Expedição, [Tempo Limite Padrão] = @Tempo_Limite_Padrão, [Muda Cor Faltando Quanto para Padrão] = @Muda_Cor_Faltando_Quanto_para_Padrão, [Muda Cor Faltando Quanto para Hora Combinada] = @Muda_Cor_Faltando_Quanto_para_Hora_Combinada, [Imprimir Comprovante Troco no Caixa] = @Imprimir_Comprovante_Troco_no_Caixa, [Usar Cadastro de Ruas e CEP] = @Usar_Cadastro_de_Ruas_e_CEP, [Imprimir Todos Produtos no Relançamento] = @Imprimir_Todos_Produtos_no_Relançamento, [Usar Controle de Tempo de Pedidos] = @Usar_Controle_de_Tempo_de_Pedidos, [Habilitar Pedido em Espera] = @Habilitar_Pedido_em_Espera, [Taxa de Entrega por Quantidade] = @Taxa_de_Entrega_por_Quantidade, [Usar Central de Entregas] = @Usar_Central_de_Entregas, [Alerta Historico Cliente] = @Alerta_Historico_Cliente, [Avisar Cliente Inativo] = @Avisar_Cliente_Inativo, [Avisar Aniversariante do Mes] = @Avisar_Aniversariante_do_Mes, [Imprimir_Conferencia_Finalizacao] = @Imprimir_Conferencia_Finalizacao, [Imprimir_Conferencia_Expedicao_Pedido] = @Imprimir_Conferencia_Expedicao_Pedido, [Taxa Entrega] = @Taxa_Entrega, [Identificador de Chamadas] = @Identificador_de_Chamadas, [Serial Identificador] = @Serial_Identificador, [Não Imprimir Cupom Entregador] = @Nao_Imprimir_Cupom_Entregador, [Pedir Operador] = @Pedir_Operador, [Quantidade Taxa Entrega Padrao] = @Quantidade_Taxa_Entrega_Padrao, [Esta é a Central] = @Esta_e_a_Central, [EP_SINAL_MINIMO_OBRIGATORIO] = @EP_Sinal_Minimo_Obrigatorio, [EP_MSG_CUPOM_CLIENTE] = @EP_Msg_Cupom_Cliente, [Numero Loja Central] = @Numero_Loja_Central, [Nº Dias Cliente Inativo] = @Nº_Dias_Cliente_Inativo
 GO
 CREATE PROCEDURE [Configuracao_Entregas_Update_Servidor]
 @Tempo_Entrega_Padrão varchar(255) = NULL,
 @Numero_de_Pedidos_Entregue_no_Tempo_Padrão int = NULL,
 @Tempo_Adicional_para_Pedidos varchar(255) = NULL
 AS
+-- the store's one settings row
 UPDATE [Configurações Entrega] SET [Tempo Entrega Padrão] = @Tempo_Entrega_Padrão, [Tempo Adicional para Pedidos] = @Tempo_Adicional_para_Pedidos, [Numero de Pedidos Entregue no Tempo Padrão] = @Numero_de_Pedidos_Entregue_no_Tempo_Padrão
 GO
 CREATE PROCEDURE [Configuracao_Geral_Update]
@@ -7863,7 +8050,8 @@ CREATE PROCEDURE [Configuracao_Geral_Update]
 @EnderecoCliFinalNaNfeRetornoConsignacao varchar(255) = NULL,
 @EnderecoCliFinalNaNfeRetornoComodato varchar(255) = NULL
 AS
-UPDATE [Configurações Geral] SET [Bairro] = @Bairro, [DDD] = @DDD, [País] = @País, [Pedir Dados Consumidor ECF] = @Pedir_Dados_Consumidor_ECF, [Email] = @Email, [ConcessaoDF] = @ConcessaoDF, [EnderecoCliFinalNaNfeRetornoConsignacao] = @EnderecoCliFinalNaNfeRetornoConsignacao, [EnderecoCliFinalNaNfeRetornoComodato] = @EnderecoCliFinalNaNfeRetornoComodato WHERE [Nº Loja] = @Nº_Loja
+-- the store's one settings row; @multilojas 1 (the developer's mode, MinhaConfiguracao): the store number itself may change
+UPDATE [Configurações Geral] SET [Bairro] = @Bairro, [DDD] = @DDD, [País] = @País, [Pedir Dados Consumidor ECF] = @Pedir_Dados_Consumidor_ECF, [Email] = @Email, [ConcessaoDF] = @ConcessaoDF, [EnderecoCliFinalNaNfeRetornoConsignacao] = @EnderecoCliFinalNaNfeRetornoConsignacao, [EnderecoCliFinalNaNfeRetornoComodato] = @EnderecoCliFinalNaNfeRetornoComodato, [Nº Loja] = CASE WHEN @multilojas = 1 OR [Nº Loja] IS NULL THEN @Nº_Loja ELSE [Nº Loja] END
 GO
 CREATE PROCEDURE [Configuracao_Monitor_Update]
 @Imprimir_Monitor_Mesa bit = NULL,
@@ -7949,18 +8137,18 @@ CREATE PROCEDURE [Configuracao_Monitor_Update]
 @Copa9_S decimal(18,4) = NULL,
 @Copa10_S decimal(18,4) = NULL
 AS
-UPDATE [Configurações Monitor] SET [Imprimir Monitor Mesa] = @Imprimir_Monitor_Mesa, [Imprimir Monitor Mesa Bar] = @Imprimir_Monitor_Mesa_Bar, [Imprimir Monitor Mesa Copa] = @Imprimir_Monitor_Mesa_Copa, [Imprimir Monitor Mesa Cozinha] = @Imprimir_Monitor_Mesa_Cozinha, [Imprimir Monitor Mesa Nenhum] = @Imprimir_Monitor_Mesa_Nenhum, [Imprimir Monitor Cartao] = @Imprimir_Monitor_Cartao, [Imprimir Monitor Cartao Bar] = @Imprimir_Monitor_Cartao_Bar, [Imprimir Monitor Cartao Copa] = @Imprimir_Monitor_Cartao_Copa, [Imprimir Monitor Cartao Cozinha] = @Imprimir_Monitor_Cartao_Cozinha, [Imprimir Monitor Cartao Nenhum] = @Imprimir_Monitor_Cartao_Nenhum, [Imprimir Monitor Balcao] = @Imprimir_Monitor_Balcao, [Imprimir Monitor Balcao Bar] = @Imprimir_Monitor_Balcao_Bar, [Imprimir Monitor Balcao Copa] = @Imprimir_Monitor_Balcao_Copa, [Imprimir Monitor Balcao Cozinha] = @Imprimir_Monitor_Balcao_Cozinha, [Imprimir Monitor Balcao Nenhum] = @Imprimir_Monitor_Balcao_Nenhum, [Imprimir Monitor Entrega] = @Imprimir_Monitor_Entrega, [Imprimir Monitor Entrega Bar] = @Imprimir_Monitor_Entrega_Bar, [Imprimir Monitor Entrega Copa] = @Imprimir_Monitor_Entrega_Copa, [Imprimir Monitor Entrega Cozinha] = @Imprimir_Monitor_Entrega_Cozinha, [Imprimir Monitor Entrega Nenhum] = @Imprimir_Monitor_Entrega_Nenhum, [Bar] = @Bar, [Cozinha] = @Cozinha, [Nenhum] = @Nenhum, [Copa] = @Copa, [Copa2] = @Copa2, [Copa3] = @Copa3, [Copa4] = @Copa4, [Copa5] = @Copa5, [Copa6] = @Copa6, [Copa7] = @Copa7, [Copa8] = @Copa8, [Copa9] = @Copa9, [Copa10] = @Copa10, [Bar S] = @Bar_S, [Cozinha S] = @Cozinha_S, [Nenhum S] = @Nenhum_S, [Copa S] = @Copa_S, [Copa2 S] = @Copa2_S, [Copa3 S] = @Copa3_S, [Copa4 S] = @Copa4_S, [Copa5 S] = @Copa5_S, [Copa6 S] = @Copa6_S, [Copa7 S] = @Copa7_S, [Copa8 S] = @Copa8_S, [Copa9 S] = @Copa9_S, [Copa10 S] = @Copa10_S
+UPDATE [Configurações Monitor] SET [Imprimir Monitor Mesa] = @Imprimir_Monitor_Mesa, [Imprimir Monitor Mesa Bar] = @Imprimir_Monitor_Mesa_Bar, [Imprimir Monitor Mesa Copa] = @Imprimir_Monitor_Mesa_Copa, [Imprimir Monitor Mesa Cozinha] = @Imprimir_Monitor_Mesa_Cozinha, [Imprimir Monitor Mesa Nenhum] = @Imprimir_Monitor_Mesa_Nenhum, [Imprimir Monitor Cartao] = @Imprimir_Monitor_Cartao, [Imprimir Monitor Cartao Bar] = @Imprimir_Monitor_Cartao_Bar, [Imprimir Monitor Cartao Copa] = @Imprimir_Monitor_Cartao_Copa, [Imprimir Monitor Cartao Cozinha] = @Imprimir_Monitor_Cartao_Cozinha, [Imprimir Monitor Cartao Nenhum] = @Imprimir_Monitor_Cartao_Nenhum, [Imprimir Monitor Balcao] = @Imprimir_Monitor_Balcao, [Imprimir Monitor Balcao Bar] = @Imprimir_Monitor_Balcao_Bar, [Imprimir Monitor Balcao Copa] = @Imprimir_Monitor_Balcao_Copa, [Imprimir Monitor Balcao Cozinha] = @Imprimir_Monitor_Balcao_Cozinha, [Imprimir Monitor Balcao Nenhum] = @Imprimir_Monitor_Balcao_Nenhum, [Imprimir Monitor Entrega] = @Imprimir_Monitor_Entrega, [Imprimir Monitor Entrega Bar] = @Imprimir_Monitor_Entrega_Bar, [Imprimir Monitor Entrega Copa] = @Imprimir_Monitor_Entrega_Copa, [Imprimir Monitor Entrega Cozinha] = @Imprimir_Monitor_Entrega_Cozinha, [Imprimir Monitor Entrega Nenhum] = @Imprimir_Monitor_Entrega_Nenhum, [Bar] = @Bar, [Cozinha] = @Cozinha, [Nenhum] = @Nenhum, [Copa] = @Copa, [Copa2] = @Copa2, [Copa3] = @Copa3, [Copa4] = @Copa4, [Copa5] = @Copa5, [Copa6] = @Copa6, [Copa7] = @Copa7, [Copa8] = @Copa8, [Copa9] = @Copa9, [Copa10] = @Copa10, [Bar S] = @Bar_S, [Cozinha S] = @Cozinha_S, [Nenhum S] = @Nenhum_S, [Copa S] = @Copa_S, [Copa2 S] = @Copa2_S, [Copa3 S] = @Copa3_S, [Copa4 S] = @Copa4_S, [Copa5 S] = @Copa5_S, [Copa6 S] = @Copa6_S, [Copa7 S] = @Copa7_S, [Copa8 S] = @Copa8_S, [Copa9 S] = @Copa9_S, [Copa10 S] = @Copa10_S, [Imprimir Monitor Mesa Copa 2] = @Monitor_Imprimir_Mesa_Copa2, [Imprimir Monitor Mesa Copa 3] = @Monitor_Imprimir_Mesa_Copa3, [Imprimir Monitor Cartao Copa 2] = @Monitor_Imprimir_Cartao_Copa2, [Imprimir Monitor Cartao Copa 3] = @Monitor_Imprimir_Cartao_Copa3, [Imprimir Monitor Balcao Copa 2] = @Monitor_Imprimir_Balcao_Copa2, [Imprimir Monitor Balcao Copa 3] = @Monitor_Imprimir_Balcao_Copa3, [Imprimir Monitor Entrega Copa 2] = @Monitor_Imprimir_Entrega_Copa2, [Imprimir Monitor Entrega Copa 3] = @Monitor_Imprimir_Entrega_Copa3, [Imprimir Monitor Mesa Copa 4] = @Monitor_Imprimir_Mesa_Copa4, [Imprimir Monitor Mesa Copa 5] = @Monitor_Imprimir_Mesa_Copa5, [Imprimir Monitor Mesa Copa 6] = @Monitor_Imprimir_Mesa_Copa6, [Imprimir Monitor Mesa Copa 7] = @Monitor_Imprimir_Mesa_Copa7, [Imprimir Monitor Mesa Copa 8] = @Monitor_Imprimir_Mesa_Copa8, [Imprimir Monitor Mesa Copa 9] = @Monitor_Imprimir_Mesa_Copa9, [Imprimir Monitor Mesa Copa 10] = @Monitor_Imprimir_Mesa_Copa10, [Imprimir Monitor Cartao Copa 4] = @Monitor_Imprimir_Cartao_Copa4, [Imprimir Monitor Cartao Copa 5] = @Monitor_Imprimir_Cartao_Copa5, [Imprimir Monitor Cartao Copa 6] = @Monitor_Imprimir_Cartao_Copa6, [Imprimir Monitor Cartao Copa 7] = @Monitor_Imprimir_Cartao_Copa7, [Imprimir Monitor Cartao Copa 8] = @Monitor_Imprimir_Cartao_Copa8, [Imprimir Monitor Cartao Copa 9] = @Monitor_Imprimir_Cartao_Copa9, [Imprimir Monitor Cartao Copa 10] = @Monitor_Imprimir_Cartao_Copa10, [Imprimir Monitor Balcao Copa 4] = @Monitor_Imprimir_Balcao_Copa4, [Imprimir Monitor Balcao Copa 5] = @Monitor_Imprimir_Balcao_Copa5, [Imprimir Monitor Balcao Copa 6] = @Monitor_Imprimir_Balcao_Copa6, [Imprimir Monitor Balcao Copa 7] = @Monitor_Imprimir_Balcao_Copa7, [Imprimir Monitor Balcao Copa 8] = @Monitor_Imprimir_Balcao_Copa8, [Imprimir Monitor Balcao Copa 9] = @Monitor_Imprimir_Balcao_Copa9, [Imprimir Monitor Balcao Copa 10] = @Monitor_Imprimir_Balcao_Copa10, [Imprimir Monitor Entrega Copa 4] = @Monitor_Imprimir_Entrega_Copa4, [Imprimir Monitor Entrega Copa 5] = @Monitor_Imprimir_Entrega_Copa5, [Imprimir Monitor Entrega Copa 6] = @Monitor_Imprimir_Entrega_Copa6, [Imprimir Monitor Entrega Copa 7] = @Monitor_Imprimir_Entrega_Copa7, [Imprimir Monitor Entrega Copa 8] = @Monitor_Imprimir_Entrega_Copa8, [Imprimir Monitor Entrega Copa 9] = @Monitor_Imprimir_Entrega_Copa9, [Imprimir Monitor Entrega Copa 10] = @Monitor_Imprimir_Entrega_Copa10
 GO
 CREATE PROCEDURE [Configuracao_Multilojas_Update]
 @MultiLojas_Gerar_Contas_Pagar_Transferencia_Mercadoria varchar(255) = NULL,
 @MultiLojas_Importar_Tabela_Cartao_Ocorrencia decimal(18,4) = NULL,
-@MultiLojas_Importar_Tabela_Comissao varchar(255) = NULL,
-@MultiLojas_Importar_Tabela_Desconto varchar(255) = NULL,
-@MultiLojas_Importar_Tabela_Produto varchar(255) = NULL,
+@Importar_Tabela_Comissao varchar(255) = NULL,
+@Importar_Tabela_Desconto varchar(255) = NULL,
+@Importar_Tabela_Produto varchar(255) = NULL,
 @Importar_Tabela_Contra_Vale_Emitido int = NULL,
 @Importar_Tabela_Conciliacao_de_Caixa int = NULL,
-@MultiLojas_Importar_Tabela_Cartao_Ocorrencia2 varchar(255) = NULL,
-@MultiLojas_Importar_Tabela_Cartao_Pago varchar(255) = NULL,
+@Importar_Tabela_Cartoes_Ocorrencias varchar(255) = NULL,
+@Importar_Tabela_Cartoes_Pagos varchar(255) = NULL,
 @Importar_Tabela_Conta_Cancelada bit = NULL,
 @Importar_Tabela_Pedido_Cancelado bit = NULL,
 @Importar_Tabela_Conta_Corrente_Assinada int = NULL,
@@ -7969,17 +8157,17 @@ CREATE PROCEDURE [Configuracao_Multilojas_Update]
 @Importar_Tabela_Giro_de_Mesa int = NULL,
 @Importar_Tabela_Transferencia_Mesa int = NULL,
 @MultiLojas_Nao_Importar_Preco_Venda_Estoque decimal(18,4) = NULL,
-@MultiLojas_Nao_Importar_Tributos_Estoque varchar(255) = NULL,
-@MultiLojas_Nao_Importar_Local_Impressao_Estoque varchar(255) = NULL,
+@Nao_Importar_Tributos varchar(255) = NULL,
+@Nao_Importar_Local_Impressao varchar(255) = NULL,
 @Bloquear_Cadastro_de_Ruas_e_CEP varchar(255) = NULL,
 @MultiLojas_Importar_Importar_Ponto_Cliente int = NULL,
-@MultiLojas_Importar_Importar_Sangrias varchar(255) = NULL,
+@Importar_Tabela_Sangrias varchar(255) = NULL,
 @Importar_Tabela_Mapa_Resumo int = NULL,
 @MultiLojas_Atualiza_Preco_Compra_Tranferencia decimal(18,4) = NULL,
-@MultiLojas_Nao_Importar_Adicionais_Estoque varchar(255) = NULL,
-@MultiLojas_Nao_Importar_Promocoes_Estoque varchar(255) = NULL,
-@MultiLojas_Nao_Importar_Ordenacao_Touch_Estoque varchar(255) = NULL,
-@MultiLojas_Nao_Importar_Mais_Vendidos_Estoque varchar(255) = NULL,
+@Nao_Importar_Adicionais varchar(255) = NULL,
+@Nao_Importar_Promocoes varchar(255) = NULL,
+@Nao_Importar_Ordenacao_Touch varchar(255) = NULL,
+@Nao_Importar_Mais_Vendidos varchar(255) = NULL,
 @Cadastro_Produtos_Não_Importar_Fornecedor int = NULL,
 @Cadastro_Produtos_Não_Importar_Codigo_Referencia int = NULL,
 @Cadastro_Produtos_Não_Importar_Nao_Exibir_Cardapio int = NULL,
@@ -7993,37 +8181,37 @@ CREATE PROCEDURE [Configuracao_Multilojas_Update]
 @EmailNotificacaoSSL varchar(255) = NULL,
 @MultiLojas_ReplicarCadastro varchar(255) = NULL
 AS
-UPDATE [Configurações Multilojas] SET [MultiLojas Gerar Contas Pagar Transferencia Mercadoria] = @MultiLojas_Gerar_Contas_Pagar_Transferencia_Mercadoria, [MultiLojas Importar Tabela Cartao Ocorrencia] = @MultiLojas_Importar_Tabela_Cartao_Ocorrencia, [Importar Tabela Contra Vale Emitido] = @Importar_Tabela_Contra_Vale_Emitido, [Importar Tabela Conciliacao de Caixa] = @Importar_Tabela_Conciliacao_de_Caixa, [Importar Tabela Conta Cancelada] = @Importar_Tabela_Conta_Cancelada, [Importar Tabela Pedido Cancelado] = @Importar_Tabela_Pedido_Cancelado, [Importar Tabela Conta Corrente Assinada] = @Importar_Tabela_Conta_Corrente_Assinada, [Importar Tabela Livro Fiscal] = @Importar_Tabela_Livro_Fiscal, [Importar Tabela Conta Reimpressa] = @Importar_Tabela_Conta_Reimpressa, [Importar Tabela Giro de Mesa] = @Importar_Tabela_Giro_de_Mesa, [Importar Tabela Transferencia Mesa] = @Importar_Tabela_Transferencia_Mesa, [MultiLojas Nao Importar Preco Venda Estoque] = @MultiLojas_Nao_Importar_Preco_Venda_Estoque, [Bloquear Cadastro de Ruas e CEP] = @Bloquear_Cadastro_de_Ruas_e_CEP, [MultiLojas Importar Importar Ponto Cliente] = @MultiLojas_Importar_Importar_Ponto_Cliente, [Importar Tabela Mapa Resumo] = @Importar_Tabela_Mapa_Resumo, [MultiLojas Atualiza Preco Compra Tranferencia] = @MultiLojas_Atualiza_Preco_Compra_Tranferencia, [Cadastro Produtos Não Importar Fornecedor] = @Cadastro_Produtos_Não_Importar_Fornecedor, [Cadastro Produtos Não Importar Codigo Referencia] = @Cadastro_Produtos_Não_Importar_Codigo_Referencia, [Cadastro Produtos Não Importar Nao Exibir Cardapio] = @Cadastro_Produtos_Não_Importar_Nao_Exibir_Cardapio, [Multilojas ReplicaLoja] = @Multilojas_ReplicaLoja, [Multilojas ReplicaMix] = @Multilojas_ReplicaMix, [EmailNotificacao] = @EmailNotificacao, [EmailNotificacaoRemetente] = @EmailNotificacaoRemetente, [EmailNotificacaoSenha] = @EmailNotificacaoSenha, [EmailNotificacaoServidor] = @EmailNotificacaoServidor, [EmailNotificacaoPorta] = @EmailNotificacaoPorta, [EmailNotificacaoSSL] = @EmailNotificacaoSSL, [MultiLojas ReplicarCadastro] = @MultiLojas_ReplicarCadastro
+UPDATE [Configurações Multilojas] SET [MultiLojas Gerar Contas Pagar Transferencia Mercadoria] = @MultiLojas_Gerar_Contas_Pagar_Transferencia_Mercadoria, [MultiLojas Importar Tabela Cartao Ocorrencia] = @MultiLojas_Importar_Tabela_Cartao_Ocorrencia, [Importar Tabela Contra Vale Emitido] = @Importar_Tabela_Contra_Vale_Emitido, [Importar Tabela Conciliacao de Caixa] = @Importar_Tabela_Conciliacao_de_Caixa, [Importar Tabela Conta Cancelada] = @Importar_Tabela_Conta_Cancelada, [Importar Tabela Pedido Cancelado] = @Importar_Tabela_Pedido_Cancelado, [Importar Tabela Conta Corrente Assinada] = @Importar_Tabela_Conta_Corrente_Assinada, [Importar Tabela Livro Fiscal] = @Importar_Tabela_Livro_Fiscal, [Importar Tabela Conta Reimpressa] = @Importar_Tabela_Conta_Reimpressa, [Importar Tabela Giro de Mesa] = @Importar_Tabela_Giro_de_Mesa, [Importar Tabela Transferencia Mesa] = @Importar_Tabela_Transferencia_Mesa, [MultiLojas Nao Importar Preco Venda Estoque] = @MultiLojas_Nao_Importar_Preco_Venda_Estoque, [Bloquear Cadastro de Ruas e CEP] = @Bloquear_Cadastro_de_Ruas_e_CEP, [MultiLojas Importar Importar Ponto Cliente] = @MultiLojas_Importar_Importar_Ponto_Cliente, [Importar Tabela Mapa Resumo] = @Importar_Tabela_Mapa_Resumo, [MultiLojas Atualiza Preco Compra Tranferencia] = @MultiLojas_Atualiza_Preco_Compra_Tranferencia, [Cadastro Produtos Não Importar Fornecedor] = @Cadastro_Produtos_Não_Importar_Fornecedor, [Cadastro Produtos Não Importar Codigo Referencia] = @Cadastro_Produtos_Não_Importar_Codigo_Referencia, [Cadastro Produtos Não Importar Nao Exibir Cardapio] = @Cadastro_Produtos_Não_Importar_Nao_Exibir_Cardapio, [Multilojas ReplicaLoja] = @Multilojas_ReplicaLoja, [Multilojas ReplicaMix] = @Multilojas_ReplicaMix, [EmailNotificacao] = @EmailNotificacao, [EmailNotificacaoRemetente] = @EmailNotificacaoRemetente, [EmailNotificacaoSenha] = @EmailNotificacaoSenha, [EmailNotificacaoServidor] = @EmailNotificacaoServidor, [EmailNotificacaoPorta] = @EmailNotificacaoPorta, [EmailNotificacaoSSL] = @EmailNotificacaoSSL, [MultiLojas ReplicarCadastro] = @MultiLojas_ReplicarCadastro, [Importar Tabela Comissao] = @Importar_Tabela_Comissao, [Importar Tabela Desconto] = @Importar_Tabela_Desconto, [Importar Tabela Produto] = @Importar_Tabela_Produto, [Importar Tabela Cartoes Ocorrencias] = @Importar_Tabela_Cartoes_Ocorrencias, [Importar Tabela Cartoes Pagos] = @Importar_Tabela_Cartoes_Pagos, [Cadastro Produtos Não Importar Tributos] = @Nao_Importar_Tributos, [Cadastro Produtos Não Importar Local Impressão] = @Nao_Importar_Local_Impressao, [Importar Tabela Sangrias] = @Importar_Tabela_Sangrias, [Cadastro Produtos Não Importar Adicionais] = @Nao_Importar_Adicionais, [Cadastro Produtos Não Importar Promoções] = @Nao_Importar_Promocoes, [Cadastro Produtos Não Importar Ordenação Touch] = @Nao_Importar_Ordenacao_Touch, [Cadastro Produtos Não Importar Mais Vendidos] = @Nao_Importar_Mais_Vendidos
 GO
 CREATE PROCEDURE [Configuracao_Perifericos_Update]
 @Imprimir_Conferência_Produtos varchar(255) = NULL,
 @Não_Imprimir_Código_Interno_Cupom int = NULL,
 @Modelo_ECF varchar(255) = NULL,
-@Perifericos_Serie_ECF varchar(255) = NULL,
+@Serie_ECF varchar(255) = NULL,
 @Modelo_Gaveta varchar(255) = NULL,
 @Controle_Abertura_Gaveta int = NULL,
-@Perifericos_Display_Torre varchar(255) = NULL,
+@Modelo_Display_Torre_Cliente varchar(255) = NULL,
 @Serial_Display_Torre_Cliente varchar(255) = NULL,
 @Modelo_PinPad_Pendura varchar(255) = NULL,
 @Modelo_Etiqueta_Balança varchar(255) = NULL,
 @Caminho_TEF_Discado varchar(255) = NULL,
-@Perifericos_Caminho_TEF_Discado varchar(255) = NULL,
+@Caminho_TEF_Dedicado varchar(255) = NULL,
 @Número_Vias_TEF int = NULL,
 @Dividir_Vários_Cupons_Para_Cartão_Crédito varchar(255) = NULL,
 @Serial_PinPad_Pendura varchar(255) = NULL,
-@Bematech_Restaurante varchar(255) = NULL,
+@ECF_Restaurante varchar(255) = NULL,
 @Balança_Porta_Serial varchar(255) = NULL,
 @Balança_Bits_por_Segundo varchar(255) = NULL,
 @Balança_Paridade varchar(255) = NULL,
 @Balança_Bits_de_Dados varchar(255) = NULL,
 @Balança_Bits_de_Parada varchar(255) = NULL,
 @Senha_Abertura_Gaveta varchar(255) = NULL,
-@Perifericos_Serial_ECF varchar(255) = NULL,
+@Porta_ECF varchar(255) = NULL,
 @multilojas varchar(255) = NULL,
 @Caminho_TEF_Hipercard varchar(255) = NULL,
-@Perifericos_GECF_Remoto varchar(255) = NULL,
-@Perifericos_TEF_Direcao varchar(255) = NULL,
-@Perifericos_Balanca_Protocolo varchar(255) = NULL,
+@GECF_Remoto varchar(255) = NULL,
+@TEF_Dedicado varchar(255) = NULL,
+@Balanca_Protocolo varchar(255) = NULL,
 @IPServidorTEF varchar(255) = NULL,
 @CodigoEmpresaTEF varchar(255) = NULL,
 @CaminhoArquivoIntegracaoCatraca text = NULL,
@@ -8031,7 +8219,9 @@ CREATE PROCEDURE [Configuracao_Perifericos_Update]
 @RecebimentoComanda varchar(255) = NULL,
 @ImprimirRelatoriosImpressoraCaixa bit = NULL
 AS
-UPDATE [Configurações Periféricos] SET [Imprimir Conferência Produtos] = @Imprimir_Conferência_Produtos, [Não Imprimir Código Interno Cupom] = @Não_Imprimir_Código_Interno_Cupom, [Modelo ECF] = @Modelo_ECF, [Modelo Gaveta] = @Modelo_Gaveta, [Serial Display Torre Cliente] = @Serial_Display_Torre_Cliente, [Modelo PinPad Pendura] = @Modelo_PinPad_Pendura, [Modelo Etiqueta Balança] = @Modelo_Etiqueta_Balança, [Caminho TEF Discado] = @Caminho_TEF_Discado, [Dividir Vários Cupons Para Cartão Crédito] = @Dividir_Vários_Cupons_Para_Cartão_Crédito, [Serial PinPad Pendura] = @Serial_PinPad_Pendura, [Balança Porta Serial] = @Balança_Porta_Serial, [Balança Bits por Segundo] = @Balança_Bits_por_Segundo, [Balança Paridade] = @Balança_Paridade, [Balança Bits de Dados] = @Balança_Bits_de_Dados, [Balança Bits de Parada] = @Balança_Bits_de_Parada, [Senha Abertura Gaveta] = @Senha_Abertura_Gaveta, [Caminho TEF Hipercard] = @Caminho_TEF_Hipercard, [IPServidorTEF] = @IPServidorTEF, [CaminhoArquivoIntegracaoCatraca] = @CaminhoArquivoIntegracaoCatraca, [MascaraIntegracaoCatraca] = @MascaraIntegracaoCatraca, [RecebimentoComanda] = @RecebimentoComanda, [ImprimirRelatoriosImpressoraCaixa] = @ImprimirRelatoriosImpressoraCaixa, [Controle Abertura Gaveta] = @Controle_Abertura_Gaveta, [Número Vias TEF] = @Número_Vias_TEF, [CodigoEmpresaTEF] = @CodigoEmpresaTEF
+-- the store's one settings row
+-- unused: @multilojas (the developer's mode the screen computes (MinhaConfiguracao); the values it sends are written alike)
+UPDATE [Configurações Periféricos] SET [Imprimir Conferência Produtos] = @Imprimir_Conferência_Produtos, [Não Imprimir Código Interno Cupom] = @Não_Imprimir_Código_Interno_Cupom, [Modelo ECF] = @Modelo_ECF, [Modelo Gaveta] = @Modelo_Gaveta, [Serial Display Torre Cliente] = @Serial_Display_Torre_Cliente, [Modelo PinPad Pendura] = @Modelo_PinPad_Pendura, [Modelo Etiqueta Balança] = @Modelo_Etiqueta_Balança, [Caminho TEF Discado] = @Caminho_TEF_Discado, [Dividir Vários Cupons Para Cartão Crédito] = @Dividir_Vários_Cupons_Para_Cartão_Crédito, [Serial PinPad Pendura] = @Serial_PinPad_Pendura, [Balança Porta Serial] = @Balança_Porta_Serial, [Balança Bits por Segundo] = @Balança_Bits_por_Segundo, [Balança Paridade] = @Balança_Paridade, [Balança Bits de Dados] = @Balança_Bits_de_Dados, [Balança Bits de Parada] = @Balança_Bits_de_Parada, [Senha Abertura Gaveta] = @Senha_Abertura_Gaveta, [Caminho TEF Hipercard] = @Caminho_TEF_Hipercard, [IPServidorTEF] = @IPServidorTEF, [CaminhoArquivoIntegracaoCatraca] = @CaminhoArquivoIntegracaoCatraca, [MascaraIntegracaoCatraca] = @MascaraIntegracaoCatraca, [RecebimentoComanda] = @RecebimentoComanda, [ImprimirRelatoriosImpressoraCaixa] = @ImprimirRelatoriosImpressoraCaixa, [Série ECF] = @Serie_ECF, [Modelo Display Torre Cliente] = @Modelo_Display_Torre_Cliente, [Caminho TEF Dedicado] = @Caminho_TEF_Dedicado, [ECF Restaurante] = @ECF_Restaurante, [Porta ECF] = @Porta_ECF, [G-ECF Remoto] = @GECF_Remoto, [TEF Dedicado] = @TEF_Dedicado, [BalancaProtoloco] = @Balanca_Protocolo, [Controle Abertura Gaveta] = @Controle_Abertura_Gaveta, [Número Vias TEF] = @Número_Vias_TEF, [CodigoEmpresaTEF] = @CodigoEmpresaTEF
 GO
 CREATE PROCEDURE [Configuracao_Usuarios_Inserir]
 @Codigo float = NULL,
@@ -8045,33 +8235,33 @@ CREATE PROCEDURE [Configuracao_Vendas_Update]
 @Cobrar_Serviço bit = NULL,
 @Valor_Serviço varchar(255) = NULL,
 @Pedir_Atendente varchar(255) = NULL,
-@Vendas_Codigo_Barras varchar(255) = NULL,
+@Usar_Leitor_Codigo_Barras varchar(255) = NULL,
 @Cobrar_Frações_Pelo_Preço_Maior decimal(18,4) = NULL,
-@Vendas_Pedir_Senha_Cancelamento varchar(255) = NULL,
+@Senha_Para_Cancelamentos varchar(255) = NULL,
 @Enter_Para_Cardápio varchar(255) = NULL,
 @Não_Imprimir_Produtos_F3 varchar(255) = NULL,
-@Vendas_Cabecalho_Pedido varchar(255) = NULL,
+@Imprimir_Cabecalho_Nos_Pedidos varchar(255) = NULL,
 @Ocultar_Detalhes_Mapa varchar(255) = NULL,
 @Bloquear_Enter_Para_Mapa varchar(255) = NULL,
 @Controle_de_Tablita int = NULL,
-@Vendas_Nao_Arrendondar_UmTerco_Relatorios varchar(255) = NULL,
-@Vendas_NDiasPendura varchar(255) = NULL,
-@Vendas_Numeracao_Inicial_Mesa varchar(255) = NULL,
-@Vendas_Numeracao_Final_Mesa varchar(255) = NULL,
+@Nao_Arredondar_Um_Terco_Relatorios varchar(255) = NULL,
+@Numero_Dias_Conta_Assinada varchar(255) = NULL,
+@Numeracao_Mesa_Restrita_Inicio varchar(255) = NULL,
+@Numeracao_Mesa_Restrita_Fim varchar(255) = NULL,
 @Baixar_Estoque_On_Line varchar(255) = NULL,
 @Busca_Padrão_Pendura varchar(255) = NULL,
-@Vendas_Pedir_Senha_Pendura varchar(255) = NULL,
+@Senha_Para_Conta_Assinada varchar(255) = NULL,
 @Senha_Para_Cortesia varchar(255) = NULL,
 @Texto_Serviço varchar(255) = NULL,
 @Checar_Importação_Tabela_Produtos int = NULL,
 @Checar_Importação_Clientes int = NULL,
 @Usar_Observações_por_Subgrupo varchar(255) = NULL,
-@Vendas_CortesiaExclusivo varchar(255) = NULL,
-@Imprimir_Comprovante_de_Transferência_de_Item varchar(255) = NULL,
-@Vendas_Imprimir_Comprovante_Transferencia_Item varchar(255) = NULL,
+@Cortesia_Exclusiva varchar(255) = NULL,
+@Imprimir_Comprovante_Transferencia_Mesa varchar(255) = NULL,
+@Imprimir_Comprovante_Transferencia_Item varchar(255) = NULL,
 @Pedir_Senha_para_Transferência_de_Item varchar(255) = NULL,
-@Vendas_Procura_Observacao_Codigo varchar(255) = NULL,
-@Vendas_Checar_Importacao_Funcionario varchar(255) = NULL,
+@Procurar_Observacao_Pelo_Codigo varchar(255) = NULL,
+@Checar_Importacao_Funcionarios varchar(255) = NULL,
 @Tecla_de_Atalho_sem_Quantidade decimal(18,4) = NULL,
 @Não_Carrega_Ultimo_Atendente varchar(255) = NULL,
 @Pede_Senha_do_Atendente varchar(255) = NULL,
@@ -8084,7 +8274,8 @@ CREATE PROCEDURE [Configuracao_Vendas_Update]
 @GravarServicoComoProduto varchar(255) = NULL,
 @ImpressaoPendente varchar(255) = NULL
 AS
-UPDATE [Configurações Vendas] SET [Cobrar Serviço] = @Cobrar_Serviço, [Valor Serviço] = CAST(NULLIF(REPLACE(@Valor_Serviço, ',', '.'), '') AS decimal(18,4)), [Pedir Atendente] = @Pedir_Atendente, [Cobrar Frações Pelo Preço Maior] = @Cobrar_Frações_Pelo_Preço_Maior, [Enter Para Cardápio] = @Enter_Para_Cardápio, [Não Imprimir Produtos F3] = @Não_Imprimir_Produtos_F3, [Ocultar Detalhes Mapa] = @Ocultar_Detalhes_Mapa, [Bloquear Enter Para Mapa] = @Bloquear_Enter_Para_Mapa, [Baixar Estoque On Line] = @Baixar_Estoque_On_Line, [Busca Padrão Pendura] = @Busca_Padrão_Pendura, [Senha Para Cortesia] = @Senha_Para_Cortesia, [Texto Serviço] = @Texto_Serviço, [Checar Importação Tabela Produtos] = @Checar_Importação_Tabela_Produtos, [Checar Importação Clientes] = @Checar_Importação_Clientes, [Usar Observações por Subgrupo] = @Usar_Observações_por_Subgrupo, [Imprimir Comprovante de Transferência de Item] = @Imprimir_Comprovante_de_Transferência_de_Item, [Pedir Senha para Transferência de Item] = @Pedir_Senha_para_Transferência_de_Item, [Tecla de Atalho sem Quantidade] = @Tecla_de_Atalho_sem_Quantidade, [Não Carrega Ultimo Atendente] = @Não_Carrega_Ultimo_Atendente, [Pede Senha do Atendente] = @Pede_Senha_do_Atendente, [Trazer Itens Como Transferidos] = @Trazer_Itens_Como_Transferidos, [Imprimir Comprovante Cancelamento F9] = @Imprimir_Comprovante_Cancelamento_F9, [Aplicar Desconto Padrão Somente Subtotal] = @Aplicar_Desconto_Padrão_Somente_Subtotal, [Optar Por Repique] = @Optar_Por_Repique, [RS_Obriga_ID_Consumidor] = @RS_Obriga_ID_Consumidor, [PedirSomenteCPF] = @PedirSomenteCPF, [GravarServicoComoProduto] = @GravarServicoComoProduto, [ImpressaoPendente] = @ImpressaoPendente, [Controle de Tablita] = @Controle_de_Tablita
+-- the store's one settings row
+UPDATE [Configurações Vendas] SET [Cobrar Serviço] = @Cobrar_Serviço, [Valor Serviço] = CAST(NULLIF(REPLACE(@Valor_Serviço, ',', '.'), '') AS decimal(18,4)), [Pedir Atendente] = @Pedir_Atendente, [Cobrar Frações Pelo Preço Maior] = @Cobrar_Frações_Pelo_Preço_Maior, [Enter Para Cardápio] = @Enter_Para_Cardápio, [Não Imprimir Produtos F3] = @Não_Imprimir_Produtos_F3, [Ocultar Detalhes Mapa] = @Ocultar_Detalhes_Mapa, [Bloquear Enter Para Mapa] = @Bloquear_Enter_Para_Mapa, [Baixar Estoque On Line] = @Baixar_Estoque_On_Line, [Busca Padrão Pendura] = @Busca_Padrão_Pendura, [Senha Para Cortesia] = @Senha_Para_Cortesia, [Texto Serviço] = @Texto_Serviço, [Checar Importação Tabela Produtos] = @Checar_Importação_Tabela_Produtos, [Checar Importação Clientes] = @Checar_Importação_Clientes, [Usar Observações por Subgrupo] = @Usar_Observações_por_Subgrupo, [Imprimir Comprovante de Transferência de Mesa/Cartão] = @Imprimir_Comprovante_Transferencia_Mesa, [Pedir Senha para Transferência de Item] = @Pedir_Senha_para_Transferência_de_Item, [Tecla de Atalho sem Quantidade] = @Tecla_de_Atalho_sem_Quantidade, [Não Carrega Ultimo Atendente] = @Não_Carrega_Ultimo_Atendente, [Pede Senha do Atendente] = @Pede_Senha_do_Atendente, [Trazer Itens Como Transferidos] = @Trazer_Itens_Como_Transferidos, [Imprimir Comprovante Cancelamento F9] = @Imprimir_Comprovante_Cancelamento_F9, [Aplicar Desconto Padrão Somente Subtotal] = @Aplicar_Desconto_Padrão_Somente_Subtotal, [Optar Por Repique] = @Optar_Por_Repique, [RS_Obriga_ID_Consumidor] = @RS_Obriga_ID_Consumidor, [PedirSomenteCPF] = @PedirSomenteCPF, [GravarServicoComoProduto] = @GravarServicoComoProduto, [ImpressaoPendente] = @ImpressaoPendente, [Controle de Tablita] = @Controle_de_Tablita, [Usar Leitor Código Barras] = @Usar_Leitor_Codigo_Barras, [Senha Para Cancelamentos] = @Senha_Para_Cancelamentos, [Imprimir Cabeçalho Nos Pedidos] = @Imprimir_Cabecalho_Nos_Pedidos, [Não Arrendondar 1/3 Relatórios] = @Nao_Arredondar_Um_Terco_Relatorios, [Número Dias Conta Assinada] = @Numero_Dias_Conta_Assinada, [Numeração Mesa Restrita Inicio] = @Numeracao_Mesa_Restrita_Inicio, [Numeração Mesa Restrita Fim] = @Numeracao_Mesa_Restrita_Fim, [Senha Para Conta Assinada] = @Senha_Para_Conta_Assinada, [Cortesia Exclusiva] = @Cortesia_Exclusiva, [Imprimir Comprovante de Transferência de Item] = @Imprimir_Comprovante_Transferencia_Item, [Procurar Observação Pelo Código] = @Procurar_Observacao_Pelo_Codigo, [Checar Importação Funcionários] = @Checar_Importacao_Funcionarios
 GO
 CREATE PROCEDURE [Configuracoes_Balcao_Seleciona]
 AS
@@ -8133,17 +8324,17 @@ SELECT * FROM [ConfiguracoesFidelidadeWEB]
 GO
 CREATE PROCEDURE [Configuracoes_FidelidadeWeb_Update]
 @FidelidadeWeb bit = NULL,
-@Fidelidade_ExibirSaldodePontosnoRecebimento varchar(255) = NULL,
+@SaldoPontoRecebimento varchar(255) = NULL,
 @ImprimirSaldo bit = NULL,
 @AbrirTelaFidelidadeWebAutomaticamente bit = NULL,
-@Fidelidade_Servidor varchar(255) = NULL,
-@Fidelidade_DiasParaExpirarOsPontos varchar(255) = NULL,
+@EnderecoServico varchar(255) = NULL,
+@ExpiracaoPonto varchar(255) = NULL,
 @DiasParaConsultarPontos varchar(255) = NULL,
 @PontoDobroSemanaAniversario bit = NULL,
-@Fidelidade_FatorDeConversao varchar(255) = NULL,
-@Fidelidade_TempoChecagemEnvioPontoPendencia decimal(18,4) = NULL
+@FatorConversaoPontoCompra varchar(255) = NULL,
+@TempoChecagemEnvioPontoPendencia decimal(18,4) = NULL
 AS
-UPDATE [ConfiguracoesFidelidadeWEB] SET [FidelidadeWeb] = @FidelidadeWeb, [ImprimirSaldo] = @ImprimirSaldo, [AbrirTelaFidelidadeWebAutomaticamente] = @AbrirTelaFidelidadeWebAutomaticamente, [DiasParaConsultarPontos] = CAST(NULLIF(REPLACE(@DiasParaConsultarPontos, ',', '.'), '') AS decimal(18,4)), [PontoDobroSemanaAniversario] = @PontoDobroSemanaAniversario
+UPDATE [ConfiguracoesFidelidadeWEB] SET [FidelidadeWeb] = @FidelidadeWeb, [ImprimirSaldo] = @ImprimirSaldo, [AbrirTelaFidelidadeWebAutomaticamente] = @AbrirTelaFidelidadeWebAutomaticamente, [DiasParaConsultarPontos] = CAST(NULLIF(REPLACE(@DiasParaConsultarPontos, ',', '.'), '') AS decimal(18,4)), [PontoDobroSemanaAniversario] = @PontoDobroSemanaAniversario, [SaldoPontoRecebimento] = @SaldoPontoRecebimento, [EnderecoServico] = @EnderecoServico, [ExpiracaoPonto] = @ExpiracaoPonto, [FatorConversaoPontoCompra] = @FatorConversaoPontoCompra, [TempoChecagemEnvioPontoPendencia] = @TempoChecagemEnvioPontoPendencia
 GO
 CREATE PROCEDURE [Configuracoes_Financeiro_Seleciona]
 AS
@@ -9273,9 +9464,9 @@ UPDATE [ECFs] SET [SERIE ECF] = @SERIE_ECF, [modelo ecf] = @modelo_ecf, [marca e
 GO
 CREATE PROCEDURE [Entrega_Consulta_Status_PedidoOnline]
 @CodigoIntegracao int = NULL,
-@CodigoExterno int = NULL
+@CodigoExterno varchar(100) = NULL
 AS
-SELECT * FROM [pedido] WHERE (@CodigoIntegracao IS NULL OR [CodigoIntegracao] = @CodigoIntegracao) AND (@CodigoExterno IS NULL OR [CodigoExterno] = @CodigoExterno)
+SELECT CASE WHEN EXISTS (SELECT 1 FROM [PedidosOnline] WHERE [CodigoIntegracao] = @CodigoIntegracao AND [CodigoExterno] = @CodigoExterno) THEN 1 ELSE 0 END
 GO
 CREATE PROCEDURE [Entrega_Pagamento_Delete]
 @Nº_Pedido int = NULL
@@ -9497,7 +9688,7 @@ CREATE PROCEDURE [Estoque_Inserir_Registro_01_30]
 @CST_COFINS varchar(255) = NULL,
 @RedBaseICMS decimal(18,4) = NULL,
 @CFOP_Entrada varchar(255) = NULL,
-@CST_CSOSN_Venda decimal(18,4) = NULL,
+@CST_CSOSN_Venda varchar(100) = NULL,
 @CSOSN bit = NULL,
 @AliquotaPISValorEntrada decimal(18,4) = NULL,
 @AliquotaPISPerEntrada decimal(18,4) = NULL,
@@ -9509,16 +9700,16 @@ CREATE PROCEDURE [Estoque_Inserir_Registro_01_30]
 @CST_COFINS_Entrada varchar(255) = NULL,
 @PermitirIdentificacao bit = NULL,
 @ExibirComoAdicional bit = NULL,
-@CodigoExportacao int = NULL,
+@CodigoExportacao varchar(100) = NULL,
 @UtilizaCodigoBarras bit = NULL,
 @ExibirComoHappyHour bit = NULL,
-@CodigoNaturezaReceita int = NULL,
-@CodServicoAbrasf decimal(18,4) = NULL,
+@CodigoNaturezaReceita varchar(100) = NULL,
+@CodServicoAbrasf varchar(100) = NULL,
 @ExigibilidadeISS varchar(255) = NULL,
 @IndicadorIncentivoFiscal bit = NULL,
 @NaturezaOperacaoISSQN varchar(255) = NULL
 AS
-INSERT INTO [Estoque] ([Código], [Produto], [Operador], [Grupo], [Subgrupo], [Não exibir no cardápio], [Preço Venda], [Preço Compra], [Fornecedor], [Local Impressão], [Unidade Compra], [Tecla Terminal], [Pesável], [Processado], [Imposto], [Código Referência], [Auditoria], [Cobrar Serviço], [Cobrar Consumação], [Tributo], [setor], [Validade1], [Validade2], [Receita], [Loja], [Descrição Produto], [Margem Lucro], [Texto Fiscal], [Texto Botão Touch], [Permitir Venda Fracionada], [Complemento], [Desconto Automatico], [CFOP], [CST], [CSOSN_Entrada], [IPI], [Redução ICMS], [Exige Observação], [Tributo Compra], [Tempo Adicional Entrega], [Estoque OnLine], [Inventario no Fechamento], [Medidor Fluxo Digitot], [Integracao Chopp Control], [ProdutoHappyHour], [Abate Produto Happy Hour], [Codigo Happy Hour], [Menor de Idade], [Texto Botao Pocket], [Bloquear Preço], [Atualizacao Preço], [Novo Preço], [IAT], [IPPT], [Data Atualização não Exibir no Cardápio], [Atualização não Exibir no Cardápio], [Periodicidade Inventario], [Ordem Touch], [Ordem Mais Vendidos], [Código Fornecedor], [Nao Vendavel], [Promo Habilitado], [Promo Data Inicio], [Promo Data Fim], [Promo Hora Inicio], [Promo Hora Fim], [Promo Domingo], [Promo Segunda], [Promo Terça], [Promo Quarta], [Promo Quinta], [Promo Sexta], [Promo Sabado], [Promo Preço], [Promo Percentual], [Vender Apenas em Promo], [Exibe Adicional], [Exibe Adicional em Cascata], [Um Adicional], [Nao Vender Adicional], [Quantidade Maxima Adicionais], [COD_NCM], [Contabilizar_Ticket_medio], [linha_wisr], [PIS], [COFINS], [Quantidade Minima Adicionais], [TIPO_ITEM], [PIS_Tipo_Calculo], [CST_PIS], [COFINS_TIPO_CALCULO], [CST_COFINS], [CST_CSOSN_Venda], [CSOSN], [PIS_Tipo_Calculo_Entrada], [CST_PIS_Entrada], [COFINS_Tipo_Calculo_Entrada], [CST_COFINS_Entrada], [ExibirComoAdicional], [CodigoExportacao], [UtilizaCodigoBarras], [ExibirComoHappyHour], [CodigoNaturezaReceita], [CodServicoAbrasf], [ExigibilidadeISS], [IndicadorIncentivoFiscal], [NaturezaOperacaoISSQN]) VALUES (@Código, @Produto, @Operador, @Grupo, @Subgrupo, @Não_exibir_no_cardápio, @Preço_Venda, @Preço_Compra, @Fornecedor, @Local_Impressão, @Unidade_Compra, @Tecla_Terminal, @Pesável, @Processado, @Imposto, @Código_Referência, @Auditoria, @Cobrar_Serviço, @Cobrar_Consumação, @Tributo, @setor, @Validade1, @Validade2, @Receita, @Loja, @Descrição_Produto, @Margem_Lucro, @Texto_Fiscal, @Texto_Botão_Touch, @Permitir_Venda_Fracionada, @Complemento, @Desconto_Automatico, @CFOP, @CST, @CSOSN_Entrada, @IPI, @Redução_ICMS, @Exige_Observação, @Tributo_Compra, @Tempo_Adicional_Entrega, @Estoque_OnLine, @Inventario_no_Fechamento, @Medidor_Fluxo_Digitot, @Integracao_Chopp_Control, @ProdutoHappyHour, @Abate_Produto_Happy_Hour, @Codigo_Happy_Hour, @Menor_de_Idade, @Texto_Botao_Pocket, @Bloquear_Preço, @Atualizacao_Preço, @Novo_Preço, @IAT, @IPPT, @Data_Atualização_não_Exibir_no_Cardápio, @Atualização_não_Exibir_no_Cardápio, @Periodicidade_Inventario, @Ordem_Touch, @Ordem_Mais_Vendidos, @Código_Fornecedor, @Nao_Vendavel, @Promo_Habilitado, @Promo_Data_Inicio, @Promo_Data_Fim, @Promo_Hora_Inicio, @Promo_Hora_Fim, @Promo_Domingo, @Promo_Segunda, @Promo_Terça, @Promo_Quarta, @Promo_Quinta, @Promo_Sexta, @Promo_Sabado, @Promo_Preço, @Promo_Percentual, @Vender_Apenas_em_Promo, @Exibe_Adicional, @Exibe_Adicional_em_Cascata, @Um_Adicional, @Nao_Vender_Adicional, @Quantidade_Maxima_Adicionais, @COD_NCM, @Contabilizar_Ticket_medio, @linha_wisr, @PIS, @COFINS, @Quantidade_Minima_Adicionais, @TIPO_ITEM, @PIS_Tipo_Calculo, @CST_PIS, @COFINS_TIPO_CALCULO, @CST_COFINS, @CST_CSOSN_Venda, @CSOSN, @PIS_Tipo_Calculo_Entrada, @CST_PIS_Entrada, @COFINS_Tipo_Calculo_Entrada, @CST_COFINS_Entrada, @ExibirComoAdicional, @CodigoExportacao, @UtilizaCodigoBarras, @ExibirComoHappyHour, @CodigoNaturezaReceita, @CodServicoAbrasf, @ExigibilidadeISS, @IndicadorIncentivoFiscal, @NaturezaOperacaoISSQN)
+INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Quantidade Estoque], [Quantidade Mínima], [Unidade], [Produto Composto], [Data Atualização], [Operador], [Grupo], [Subgrupo], [Não exibir no cardápio], [Preço Venda], [Preço Compra], [Fornecedor], [Local Impressão], [Unidade Compra], [Tecla Terminal], [Pesável], [Processado], [Imposto], [Código Referência], [Auditoria], [Cobrar Serviço], [Cobrar Consumação], [Tributo], [setor], [Validade1], [Validade2], [Receita], [Loja], [Descrição Produto], [Margem Lucro], [Texto Fiscal], [Texto Botão Touch], [Permitir Venda Fracionada], [Complemento], [Desconto Automatico], [CFOP], [CST], [CSOSN_Entrada], [IPI], [Redução ICMS], [Exige Observação], [Tributo Compra], [Tempo Adicional Entrega], [Estoque OnLine], [Inventario no Fechamento], [Medidor Fluxo Digitot], [Integracao Chopp Control], [ProdutoHappyHour], [Abate Produto Happy Hour], [Codigo Happy Hour], [Menor de Idade], [Texto Botao Pocket], [Bloquear Preço], [Atualizacao Preço], [Novo Preço], [IAT], [IPPT], [Data Atualização não Exibir no Cardápio], [Atualização não Exibir no Cardápio], [Periodicidade Inventario], [Ordem Touch], [Ordem Mais Vendidos], [Código Fornecedor], [Nao Vendavel], [Promo Habilitado], [Promo Data Inicio], [Promo Data Fim], [Promo Hora Inicio], [Promo Hora Fim], [Promo Domingo], [Promo Segunda], [Promo Terça], [Promo Quarta], [Promo Quinta], [Promo Sexta], [Promo Sabado], [Promo Preço], [Promo Percentual], [Vender Apenas em Promo], [Exibe Adicional], [Exibe Adicional em Cascata], [Um Adicional], [Nao Vender Adicional], [Quantidade Maxima Adicionais], [COD_NCM], [Contabilizar_Ticket_medio], [linha_wisr], [PIS], [COFINS], [Quantidade Minima Adicionais], [TIPO_ITEM], [PIS_Tipo_Calculo], [CST_PIS], [COFINS_TIPO_CALCULO], [CST_COFINS], [CST_CSOSN_Venda], [CSOSN], [PIS_Tipo_Calculo_Entrada], [CST_PIS_Entrada], [COFINS_Tipo_Calculo_Entrada], [CST_COFINS_Entrada], [ExibirComoAdicional], [CodigoExportacao], [UtilizaCodigoBarras], [ExibirComoHappyHour], [CodigoNaturezaReceita], [CodServicoAbrasf], [ExigibilidadeISS], [IndicadorIncentivoFiscal], [NaturezaOperacaoISSQN]) VALUES (@Código, @Produto, @QtdeEstoque, @QtdeMinima, @UnidadeVenda, @Composto, GETDATE(), @Operador, @Grupo, @Subgrupo, @Não_exibir_no_cardápio, @Preço_Venda, @Preço_Compra, @Fornecedor, @Local_Impressão, @Unidade_Compra, @Tecla_Terminal, @Pesável, @Processado, @Imposto, @Código_Referência, @Auditoria, @Cobrar_Serviço, @Cobrar_Consumação, @Tributo, @setor, @Validade1, @Validade2, @Receita, @Loja, @Descrição_Produto, @Margem_Lucro, @Texto_Fiscal, @Texto_Botão_Touch, @Permitir_Venda_Fracionada, @Complemento, @Desconto_Automatico, @CFOP, @CST, @CSOSN_Entrada, @IPI, @Redução_ICMS, @Exige_Observação, @Tributo_Compra, @Tempo_Adicional_Entrega, @Estoque_OnLine, @Inventario_no_Fechamento, @Medidor_Fluxo_Digitot, @Integracao_Chopp_Control, @ProdutoHappyHour, @Abate_Produto_Happy_Hour, @Codigo_Happy_Hour, @Menor_de_Idade, @Texto_Botao_Pocket, @Bloquear_Preço, @Atualizacao_Preço, @Novo_Preço, @IAT, @IPPT, @Data_Atualização_não_Exibir_no_Cardápio, @Atualização_não_Exibir_no_Cardápio, @Periodicidade_Inventario, @Ordem_Touch, @Ordem_Mais_Vendidos, @Código_Fornecedor, @Nao_Vendavel, @Promo_Habilitado, @Promo_Data_Inicio, @Promo_Data_Fim, @Promo_Hora_Inicio, @Promo_Hora_Fim, @Promo_Domingo, @Promo_Segunda, @Promo_Terça, @Promo_Quarta, @Promo_Quinta, @Promo_Sexta, @Promo_Sabado, @Promo_Preço, @Promo_Percentual, @Vender_Apenas_em_Promo, @Exibe_Adicional, @Exibe_Adicional_em_Cascata, @Um_Adicional, @Nao_Vender_Adicional, @Quantidade_Maxima_Adicionais, @COD_NCM, @Contabilizar_Ticket_medio, @linha_wisr, @PIS, @COFINS, @Quantidade_Minima_Adicionais, @TIPO_ITEM, @PIS_Tipo_Calculo, @CST_PIS, @COFINS_TIPO_CALCULO, @CST_COFINS, @CST_CSOSN_Venda, @CSOSN, @PIS_Tipo_Calculo_Entrada, @CST_PIS_Entrada, @COFINS_Tipo_Calculo_Entrada, @CST_COFINS_Entrada, @ExibirComoAdicional, NULLIF(@CodigoExportacao, ''), @UtilizaCodigoBarras, @ExibirComoHappyHour, NULLIF(@CodigoNaturezaReceita, ''), @CodServicoAbrasf, @ExigibilidadeISS, @IndicadorIncentivoFiscal, @NaturezaOperacaoISSQN)
 GO
 CREATE PROCEDURE [Estoque_Seleciona_Compos_Produto]
 @ProdutoNivel_1 decimal(18,4) = NULL,
@@ -9801,9 +9992,9 @@ GO
 CREATE PROCEDURE [Fechamento_Caixa_Finalizar]
 @Nº_Caixa int = NULL,
 @Data_Hora_Abertura datetime = NULL,
-@Fechamento decimal(18,4) = NULL
+@Fechamento int = NULL
 AS
-SELECT * FROM [Fechamento de Caixa] WHERE (@Nº_Caixa IS NULL OR [Nº Caixa] = @Nº_Caixa)
+UPDATE [Fechamento de Caixa] SET [Finalizado] = 1 WHERE [Nº Caixa] = @Nº_Caixa AND [Data/Hora Abertura] = @Data_Hora_Abertura AND [Nº Fechamento] = @Fechamento
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir]
 @Caixa varchar(255) = NULL,
@@ -9815,36 +10006,75 @@ CREATE PROCEDURE [Fechamento_Caixa_Inserir]
 @Fechamento datetime = NULL,
 @Operador_Fechamento varchar(255) = NULL,
 @SaldoFechamento decimal(18,4) = NULL,
-@Contador int = NULL,
+@Contador varchar(255) = NULL,
 @vlrTotal decimal(18,4) = NULL,
-@p12 varchar(255) = NULL,
-@p13 varchar(255) = NULL,
+@AcumuladorCortesia decimal(18,4) = NULL,
+@AcumuladorPendura decimal(18,4) = NULL,
 @Loja int = NULL,
 @Movimento datetime = NULL,
 @Importado bit = NULL,
 @Finalizado bit = NULL
 AS
-INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Valor Total], [Loja], [Data Movimento], [Importado], [Finalizado]) VALUES (@Caixa, @Abertura, @Operador_Abertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @vlrTotal, @Loja, @Movimento, @Importado, @Finalizado)
+-- unused: @SaldoAbertura @SaldoFechamento @p12 @p13 (the closing row has no balance columns; the two are sent as 0)
+INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Nº Fechamento], [Valor Total], [Loja], [Data Movimento], [Importado], [Finalizado]) VALUES (@Caixa, @Abertura, @Operador_Abertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @Contador, @vlrTotal, @Loja, @Movimento, @Importado, @Finalizado)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir_Abertura]
 @Fechamento datetime = NULL,
 @Operador_Fechamento varchar(255) = NULL,
-@NFechamento decimal(18,4) = NULL,
+@NFechamento int = NULL,
 @Loja int = NULL
 AS
-INSERT INTO [Fechamento de Caixa] ([Operador Fechamento], [Loja]) VALUES (@Operador_Fechamento, @Loja)
+-- the latest opening, the one the closing screen read, gets its closing
+-- unused: @Loja (the register's own database holds one store)
+UPDATE [Abertura Caixa] SET [Data/Hora Fechamento] = @Fechamento, [Operador Fechamento] = @Operador_Fechamento, [Nº Fechamento] = @NFechamento
+WHERE [Data/Hora Abertura] = (SELECT MAX([Data/Hora Abertura]) FROM [Abertura Caixa]) AND [Data/Hora Fechamento] IS NULL
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Limpa_Locais]
+@DataEnvioECF datetime = NULL
 AS
-DELETE FROM [Fechamento de Caixa]
+-- after the closing, the register's local rows that carry a closing number are cleared; the
+-- fiscal logs only up to the date from which pending ones are still sent
+DELETE FROM [Produto Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Produto Composições] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Caixa Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Sangrias Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Comissões Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Descontos Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Contra Vales Emitidos Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Conciliação de Caixa Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Cartões Ocorrencias Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Cartões Pagos Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Contas Canceladas Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Pedidos Cancelados Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Contas Reimpressas Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Conta Corrente Assinada Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Livros Fiscais Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Mapa Resumo Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Giro de Mesas Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Transferencia Mesa Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Fidelidade Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [CombosVendidos Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [CombosVendidosItens Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [Totalizador Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [ComissoesCanceladas Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [PedidosOnline Local] WHERE [Nº Fechamento] IS NOT NULL
+DELETE FROM [ECF Log Local] WHERE [Nº Fechamento] IS NOT NULL AND [Data Movimento] <= @DataEnvioECF
+DELETE FROM [ECF Item Log Local] WHERE [Nº Fechamento] IS NOT NULL AND [Data Movimento] <= @DataEnvioECF
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Seleciona_Entradas]
 AS
-SELECT * FROM [Fechamento de Caixa]
+-- the register's receipts since its open opening, per payment type
+SELECT [Tipo Pagamento], SUM([Valor Líquido]) AS [Total] FROM [Recebimentos]
+WHERE [Data] >= (SELECT MAX([Data/Hora Abertura]) FROM [Abertura Caixa] WHERE [Data/Hora Fechamento] IS NULL)
+GROUP BY [Tipo Pagamento] ORDER BY [Tipo Pagamento]
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Verifica_Movimento_Em_Aberto]
 AS
-SELECT * FROM [Fechamento de Caixa]
+-- the tables, counter sales and deliveries still open, which keep the register from closing
+SELECT COUNT(DISTINCT CASE WHEN [MESA] IS NOT NULL THEN [MESA] END) AS [Mesas],
+COUNT(DISTINCT [Nº Cupom Balcão]) AS [Balcao],
+COUNT(DISTINCT [Nº Cupom Entrega]) AS [Entregas]
+FROM [Movimentação] WHERE ISNULL([Encerrado], 0) = 0
 GO
 CREATE PROCEDURE [Fechamento_Conta_Delete]
 @Mesa int = NULL
@@ -9852,26 +10082,26 @@ AS
 DELETE FROM [Contas Fechadas] WHERE [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Fechamento_Conta_Mesa_Cartao]
-@Nº_Cupom int = NULL,
-@Mesa int = NULL,
-@Operador varchar(255) = NULL,
-@Período varchar(255) = NULL,
-@Nº_Pessoas int = NULL,
-@Valor_Desconto decimal(18,4) = NULL,
-@Sem_Serviço bit = NULL,
+@Nº_Cupom_1 int = NULL,
+@Mesa_2 int = NULL,
+@Operador_3 varchar(255) = NULL,
+@Período_4 varchar(255) = NULL,
+@Nº_Pessoas_6 int = NULL,
+@Valor_Desconto_7 decimal(18,4) = NULL,
+@Sem_Serviço_8 bit = NULL,
 @Imprimir bit = NULL,
-@Numero_Sequencia int = NULL,
-@Operador_Desconto varchar(255) = NULL,
-@Motivo_Desconto varchar(255) = NULL,
-@Código_Cliente int = NULL,
-@Loja_Cliente int = NULL,
-@Nº_Cupom_Central int = NULL,
-@Validador_Desconto varchar(255) = NULL,
+@Numero_Sequencia_9 int = NULL,
+@Operador_Desconto_10 varchar(255) = NULL,
+@Motivo_Desconto_11 varchar(255) = NULL,
+@Cliente_Desconto_12 int = NULL,
+@Loja_Cliente_13 int = NULL,
+@Nº_Cupom_Central_14 int = NULL,
+@Validador_Desconto_15 varchar(255) = NULL,
 @Valor_Desconto_Combo decimal(18,4) = NULL,
 @Valor_Taxa_Entrega decimal(18,4) = NULL,
 @Valor_Desconto_Fidelidade decimal(18,4) = NULL
 AS
-INSERT INTO [Contas Fechadas] ([Nº Cupom], [Mesa], [Operador], [Período], [Nº Pessoas], [Valor Desconto], [Sem Serviço], [Numero Sequencia], [Operador Desconto], [Motivo Desconto], [Código Cliente], [Loja Cliente], [Nº Cupom Central], [Validador Desconto], [ValorDescontoCombo], [Taxa Entrega], [ValorDescontoFidelidade], [Data/Hora Fechamento]) VALUES (@Nº_Cupom, @Mesa, @Operador, @Período, @Nº_Pessoas, @Valor_Desconto, @Sem_Serviço, @Numero_Sequencia, @Operador_Desconto, @Motivo_Desconto, @Código_Cliente, @Loja_Cliente, @Nº_Cupom_Central, @Validador_Desconto, @Valor_Desconto_Combo, @Valor_Taxa_Entrega, @Valor_Desconto_Fidelidade, GETDATE())
+INSERT INTO [Contas Fechadas] ([Nº Cupom], [Mesa], [Operador], [Período], [Nº Pessoas], [Valor Desconto], [Sem Serviço], [Numero Sequencia], [Operador Desconto], [Motivo Desconto], [Código Cliente], [Loja Cliente], [Nº Cupom Central], [Validador Desconto], [ValorDescontoCombo], [Taxa Entrega], [ValorDescontoFidelidade], [Data/Hora Fechamento]) VALUES (@Nº_Cupom_1, @Mesa_2, @Operador_3, @Período_4, @Nº_Pessoas_6, @Valor_Desconto_7, @Sem_Serviço_8, @Numero_Sequencia_9, @Operador_Desconto_10, @Motivo_Desconto_11, @Cliente_Desconto_12, @Loja_Cliente_13, @Nº_Cupom_Central_14, @Validador_Desconto_15, @Valor_Desconto_Combo, @Valor_Taxa_Entrega, @Valor_Desconto_Fidelidade, GETDATE())
 GO
 CREATE PROCEDURE [Fechamento_Conta_Mudar_Operador]
 @Mesa int = NULL,
@@ -9932,8 +10162,10 @@ AS
 INSERT INTO [Fechamento de Caixa] ([Data/Hora Abertura], [Nº Caixa], [Operador], [Tipo Pagamento], [Valor Apurado], [Loja], [Data/Hora Fechamento], [Período], [Credor]) VALUES (@Data_Hora_Abertura, @Nº_Caixa, @Operador, @Tipo_Pagamento, @Valor_Apurado, @Loja, @Data_Hora_Fechamento, @Período, @Credor)
 GO
 CREATE PROCEDURE [Fechamento_Seleciona_NºAtual]
+@Caixa int = NULL
 AS
-SELECT * FROM [Fechamento de Caixa]
+-- the register's last closing number
+SELECT ISNULL(MAX([Nº Fechamento]), 0) AS [Nº Fechamento Atual] FROM [Abertura Caixa] WHERE [Nº Caixa] = @Caixa
 GO
 CREATE PROCEDURE [Fechamentos_Recebidos_Select]
 @Arquivo decimal(18,4) = NULL,
@@ -10340,41 +10572,46 @@ WHERE [Loja] = @Loja AND [Nome Funcionário] LIKE @BuscaRapida
 ORDER BY [Código Funcionário]
 GO
 CREATE PROCEDURE [Funcionarios_Inserir_Registro_01_26]
-@STR varchar(255) = NULL,
-@STR2 varchar(255) = NULL,
-@STR3 varchar(255) = NULL,
-@STR4 varchar(255) = NULL,
-@STR5 varchar(255) = NULL,
-@STR6 varchar(255) = NULL,
-@STR7 varchar(255) = NULL,
-@STR8 varchar(255) = NULL,
-@STR9 varchar(255) = NULL,
-@STR10 varchar(255) = NULL,
-@STR11 varchar(255) = NULL,
-@STR12 varchar(255) = NULL,
-@STR13 varchar(255) = NULL,
-@STR14 varchar(255) = NULL,
-@STR15 varchar(255) = NULL,
-@STR16 varchar(255) = NULL,
-@STR17 varchar(255) = NULL,
-@STR18 varchar(255) = NULL,
-@STR19 varchar(255) = NULL,
-@STR20 varchar(255) = NULL,
-@STR21 varchar(255) = NULL,
-@STR22 varchar(255) = NULL,
-@STR23 varchar(255) = NULL,
-@STR24 varchar(255) = NULL,
-@STR25 varchar(255) = NULL,
+@Codigo int = NULL,
+@Nome varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@Estado varchar(50) = NULL,
+@CEP varchar(10) = NULL,
+@Telefone varchar(20) = NULL,
+@CarteiraProfissional varchar(100) = NULL,
+@CPF varchar(20) = NULL,
+@Setor varchar(100) = NULL,
+@Cargo varchar(100) = NULL,
+@RG varchar(20) = NULL,
+@DataNascimento datetime = NULL,
+@DataAdmissao datetime = NULL,
+@DataDemissao datetime = NULL,
+@Habilitado bit = NULL,
+@Observacao varchar(255) = NULL,
+@Senha varchar(100) = NULL,
+@Comissao varchar(100) = NULL,
+@Tablita bit = NULL,
+@MaoTouch varchar(100) = NULL,
+@DDD varchar(100) = NULL,
+@Loja int = NULL,
 @ChkPerfil bit = NULL,
-@STR26 varchar(255) = NULL,
-@STR27 varchar(255) = NULL,
-@STR28 varchar(255) = NULL,
-@STR29 varchar(255) = NULL,
-@STR30 varchar(255) = NULL,
-@STR31 varchar(255) = NULL,
+@Perfil int = NULL,
+@Repique varchar(100) = NULL,
+@IBGECidade varchar(100) = NULL,
+@IBGEEstado decimal(18,4) = NULL,
+@Numero int = NULL,
+@Complemento varchar(255) = NULL,
 @Agente bit = NULL
 AS
-INSERT INTO [Funcionários] ([Agente]) VALUES (@Agente)
+INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Operador], [Data Atualização], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [Telefone],
+  [Carteira Profissional], [CPF], [Setor], [Cargo], [RG], [Data Nascimento], [Data Admissão], [Data Demissão], [Habilitado], [Observação], [Senha], [Comissão],
+  [Tablita], [Mão Touch Screen], [DDD], [Loja], [Perfil], [Membro de Perfil], [Repique], [IBGE Cidade], [IBGE Estado], [Numero], [Complemento], [Agente])
+VALUES (@Codigo, @Nome, @Operador, GETDATE(), @Endereco, @Bairro, @Cidade, @Estado, @CEP, @Telefone,
+  @CarteiraProfissional, @CPF, @Setor, @Cargo, @RG, @DataNascimento, @DataAdmissao, @DataDemissao, @Habilitado, @Observacao, @Senha, @Comissao,
+  @Tablita, @MaoTouch, @DDD, @Loja, @ChkPerfil, @Perfil, @Repique, @IBGECidade, @IBGEEstado, @Numero, @Complemento, @Agente)
 GO
 CREATE PROCEDURE [Funcionarios_Seleciona_Registro]
 @CodigoFuncionario int = NULL,
@@ -10497,44 +10734,66 @@ AS
 INSERT INTO [G-ECF Comandos] ([Nsu], [Funcao], [Data/Hora], [Servidor G-ECF], [Nº Cupom], [Conexao], [Finalizado], [TEF], [Contra Vale], [Conta], [Tipo TEF], [Vinculado], [Nome Gerencial], [RecebimentoIniciadoNaComanda], [GuidVenda], [TefPorDll]) VALUES (@Nsu, @NumeroCodigo, @DayHour, @Servidor, @Nº_Cupom, @Conn, @Finalizado, @TEF, @CV, @Conta, @TipoTEF, @Vinculado, @NomeGerencial, @recebimentoIniciadoNaComanda, @guidVendaGravar, @tefPorDll)
 GO
 CREATE PROCEDURE [GECF_Dados_Insert]
-@arzNSU decimal(18,4) = NULL,
-@vlrValor decimal(18,4) = NULL,
-@Codigo decimal(18,4) = NULL,
-@Código_Produto float = NULL,
+@Nsu int = NULL,
+@Valor decimal(18,4) = NULL,
+@CodigoProduto float = NULL,
+@NomeProduto varchar(255) = NULL,
 @Tributo varchar(255) = NULL,
 @Imposto decimal(18,4) = NULL,
 @Preco decimal(18,4) = NULL,
 @Quantidade decimal(18,4) = NULL,
-@Contador decimal(18,4) = NULL,
-@Um3 bit = NULL,
+@ContadorInteiros int = NULL,
+@UmTerco bit = NULL,
 @Cancelado bit = NULL,
 @Desconto decimal(18,4) = NULL,
 @TEF bit = NULL,
-@cpfSocioTorcedor decimal(18,4) = NULL,
+@cpfSocioTorcedor varchar(20) = NULL,
 @descontoSocioTorcedor decimal(18,4) = NULL,
-@codProdutoPai decimal(18,4) = NULL,
+@codProdutoPai float = NULL,
 @dataVenda datetime = NULL,
 @precoOriginal decimal(18,4) = NULL
 AS
-INSERT INTO [G-ECF Dados] ([Código Produto]) VALUES (@Código_Produto)
+-- one item of the sale queued (NSU) for the G-ECF manager to print
+INSERT INTO [G-ECF Dados] ([Nsu], [Valor], [Código Produto], [Nome Produto], [Tributo], [Imposto], [Preço], [Quantidade], [Contador Inteiros], [1/3], [Cancelado], [Desconto], [TEF], [cpfSocioTorcedor], [descontoSocioTorcedor], [codProdutoPai], [dataVenda], [PrecoOriginal])
+VALUES (@Nsu, @Valor, @CodigoProduto, @NomeProduto, @Tributo, @Imposto, @Preco, @Quantidade, @ContadorInteiros, @UmTerco, @Cancelado, @Desconto, @TEF, @cpfSocioTorcedor, @descontoSocioTorcedor, @codProdutoPai, @dataVenda, @precoOriginal)
 GO
 CREATE PROCEDURE [GECF_Pagamentos_Insert]
-@Nsu decimal(18,4) = NULL,
+@Nsu int = NULL,
 @vlrDinheiro decimal(18,4) = NULL,
 @vlrCheque decimal(18,4) = NULL,
 @vlrCartao decimal(18,4) = NULL,
 @vlrTicket decimal(18,4) = NULL,
-@vlrCV decimal(18,4) = NULL,
+@vlrContraVale decimal(18,4) = NULL,
 @vlrAssinada decimal(18,4) = NULL,
 @vlrCortesia decimal(18,4) = NULL,
-@vlrAcresDesc decimal(18,4) = NULL,
-@Acrescimo decimal(18,4) = NULL,
+@vlrAcrescimoDesconto decimal(18,4) = NULL,
+@Acrescimo bit = NULL,
 @CPF varchar(255) = NULL,
-@TelaTP varchar(255) = NULL,
-@vlrMesa decimal(18,4) = NULL,
-@TextoROD varchar(255) = NULL
+@Tela varchar(255) = NULL,
+@Mesa int = NULL,
+@TextoPromocional varchar(255) = NULL,
+@Cliente varchar(255) = NULL,
+@Endereco varchar(255) = NULL,
+@vlrContraValeRetorno decimal(18,4) = NULL,
+@TextoGerencial varchar(255) = NULL,
+@NumeroInicio varchar(20) = NULL,
+@NumeroFim varchar(20) = NULL,
+@PorSerial bit = NULL,
+@vlrConsumacao decimal(18,4) = NULL,
+@vlrTaxaEntrega decimal(18,4) = NULL,
+@ValorTotalConta decimal(18,4) = NULL,
+@Cidade varchar(255) = NULL,
+@nomeSetorVenda varchar(255) = NULL,
+@TaxaServico decimal(18,4) = NULL,
+@GuidVenda varchar(50) = NULL,
+@AcrescimoFracionado decimal(18,4) = NULL,
+@UsarPontosFidelidade bit = NULL,
+@ValorSubTotalConta decimal(18,4) = NULL
 AS
-INSERT INTO [G-ECF Pagamentos] ([Nsu], [Acrescimo], [CPF]) VALUES (@Nsu, @Acrescimo, @CPF)
+-- @NumeroInicio, @NumeroFim: the range of a report's numbers, as text ('' none)
+-- the payments and the receipt's texts of the sale queued (NSU) for the G-ECF manager (GECF_DAL.GetVenda reads them)
+INSERT INTO [G-ECF Pagamentos] ([Nsu], [Dinheiro], [Cheque], [Cartao], [Ticket], [Contra Vale], [Assinada], [Cortesia], [Acrescimo/Desconto], [Acrescimo], [CPF], [Tela], [Mesa], [Texto Promocional], [Cliente], [Endereco], [Contra Vale Retorno], [Texto Gerencial], [Numero Inicio], [Numero Fim], [Por Serial], [Consumacao], [TaxaEntrega], [ValorTotalConta], [Cidade], [nomeSetorVenda], [TaxaServico], [GuidVenda], [AcrescimoFracionado], [UsarPontosFidelidade], [ValorSubTotalConta])
+VALUES (@Nsu, @vlrDinheiro, @vlrCheque, @vlrCartao, @vlrTicket, @vlrContraVale, @vlrAssinada, @vlrCortesia, @vlrAcrescimoDesconto, @Acrescimo, @CPF, @Tela, @Mesa, @TextoPromocional, @Cliente, @Endereco, @vlrContraValeRetorno, @TextoGerencial, CAST(NULLIF(@NumeroInicio, '') AS int), CAST(NULLIF(@NumeroFim, '') AS int), @PorSerial, @vlrConsumacao, @vlrTaxaEntrega, @ValorTotalConta, @Cidade, @nomeSetorVenda, @TaxaServico, @GuidVenda, @AcrescimoFracionado, @UsarPontosFidelidade, @ValorSubTotalConta)
 GO
 CREATE PROCEDURE [Gera_Cartoes_Encerra_Pedido]
 AS
@@ -10883,27 +11142,30 @@ AS
 SELECT [Código Motivo], [Nome Motivo], [Quantidade Ponto] FROM [Motivos Pontos Franquia] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código Motivo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome Motivo] LIKE '%' + @Filtro + '%') ORDER BY [Código Motivo]
 GO
 CREATE PROCEDURE [Livro_Caixa_Carrega_Grade]
-@NomeConta decimal(18,4) = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the account's entries in the store, each with the balance after it
+SELECT [Controle], [Compensado], [Data Lançamento], [Data Emissão], [Entrada], [Saida], (ISNULL([Saldo], 0) + ISNULL([Entrada], 0) - ISNULL([Saida], 0)) AS [Saldo], [Plano de Contas], [Plano de Contas2], [Histórico1], [Cheque]
+FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+ORDER BY [Data Lançamento], [Controle]
 GO
 CREATE PROCEDURE [Livro_Caixa_Compensar]
-@Controle varchar(255) = NULL,
+@Controle int = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL,
 @Compensar bit = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Controle IS NULL OR [Controle] = @Controle) AND (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+UPDATE [Livro Caixa] SET [Compensado] = @Compensar WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Livro_Caixa_Data_Maxima]
 @Código_Conta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT MAX([Data Lançamento]) AS [Data Lançamento] FROM [Livro Caixa] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Livro_Caixa_Deleta_Registro]
-@Controle varchar(255) = NULL,
+@Controle int = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL,
 @Deletado bit = NULL,
@@ -10911,43 +11173,58 @@ CREATE PROCEDURE [Livro_Caixa_Deleta_Registro]
 @DataDel datetime = NULL,
 @MotivoDel varchar(255) = NULL
 AS
-DELETE FROM [Livro Caixa] WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [Deletado] = @Deletado
+-- the entry stays, marked deleted with who deleted it, when and why (the balances read [Deletado] = 0)
+UPDATE [Livro Caixa] SET [Deletado] = @Deletado, [Operador Exclusão] = @OperadorDel, [Data Exclusão] = @DataDel, [Motivo Exclusão] = @MotivoDel
+WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Data]
 @Pesquisa varchar(255) = NULL,
-@VData datetime = NULL,
-@VData2 datetime = NULL,
-@NomeConta decimal(18,4) = NULL,
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Emissão] BETWEEN @VData AND @VData2
+-- @Pesquisa: 'Data Lançamento' or 'Data Emissão', the date the period applies to
+SELECT [Controle], [Compensado], [Data Lançamento], [Data Emissão], [Entrada], [Saida], (ISNULL([Saldo], 0) + ISNULL([Entrada], 0) - ISNULL([Saida], 0)) AS [Saldo], [Plano de Contas], [Plano de Contas2], [Histórico1], [Cheque]
+FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+AND ((@Pesquisa = 'Data Emissão' AND [Data Emissão] BETWEEN @DataInicio AND @DataFim) OR (@Pesquisa <> 'Data Emissão' AND [Data Lançamento] BETWEEN @DataInicio AND @DataFim))
+ORDER BY [Data Lançamento], [Controle]
 GO
 CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Numero]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
-@NomeConta decimal(18,4) = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Pesquisa: 'Nº Controle', 'Valor Entrada' or 'Valor Saída', the column @BuscaRapida is sought in
+SELECT [Controle], [Compensado], [Data Lançamento], [Data Emissão], [Entrada], [Saida], (ISNULL([Saldo], 0) + ISNULL([Entrada], 0) - ISNULL([Saida], 0)) AS [Saldo], [Plano de Contas], [Plano de Contas2], [Histórico1], [Cheque]
+FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+AND ((@Pesquisa = 'Valor Entrada' AND [Entrada] = @BuscaRapida) OR (@Pesquisa = 'Valor Saída' AND [Saida] = @BuscaRapida) OR (@Pesquisa NOT IN ('Valor Entrada', 'Valor Saída') AND [Controle] = @BuscaRapida))
+ORDER BY [Data Lançamento], [Controle]
 GO
 CREATE PROCEDURE [Livro_Caixa_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL,
-@NomeConta decimal(18,4) = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- @Pesquisa: 'Plano de Contas 1', 'Plano de Contas 2' or 'Histórico'; @BuscaRapida: a LIKE pattern
+SELECT [Controle], [Compensado], [Data Lançamento], [Data Emissão], [Entrada], [Saida], (ISNULL([Saldo], 0) + ISNULL([Entrada], 0) - ISNULL([Saida], 0)) AS [Saldo], [Plano de Contas], [Plano de Contas2], [Histórico1], [Cheque]
+FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+AND ((@Pesquisa = 'Plano de Contas 1' AND [Plano de Contas] LIKE @BuscaRapida) OR (@Pesquisa = 'Plano de Contas 2' AND [Plano de Contas2] LIKE @BuscaRapida)
+OR (@Pesquisa NOT IN ('Plano de Contas 1', 'Plano de Contas 2') AND ([Histórico1] LIKE @BuscaRapida OR [Histórico2] LIKE @BuscaRapida OR [Histórico3] LIKE @BuscaRapida)))
+ORDER BY [Data Lançamento], [Controle]
 GO
 CREATE PROCEDURE [Livro_Caixa_Inserir]
-@Controle varchar(255) = NULL,
-@Lancamento varchar(255) = NULL,
+@Controle int = NULL,
+@Lancamento datetime = NULL,
 @Emissao datetime = NULL,
 @Entrada decimal(18,4) = NULL,
-@Saida bit = NULL,
+@Saida decimal(18,4) = NULL,
 @Saldo decimal(18,4) = NULL,
-@p7 varchar(255) = NULL,
+@Banco varchar(255) = NULL,
 @Cheque varchar(255) = NULL,
-@Número_Documento int = NULL,
+@Documento varchar(255) = NULL,
 @Extorno bit = NULL,
 @Operador varchar(255) = NULL,
 @Código_Conta int = NULL,
@@ -10960,67 +11237,82 @@ CREATE PROCEDURE [Livro_Caixa_Inserir]
 @Loja int = NULL,
 @PlanoContas1 varchar(255) = NULL,
 @Plano_de_Contas2 varchar(255) = NULL,
-@Código_Barras float = NULL,
+@Código_Barras varchar(255) = NULL,
 @Compensado bit = NULL,
 @Valor_Original decimal(18,4) = NULL,
 @Fornecedor varchar(255) = NULL,
 @Transfere varchar(255) = NULL,
-@Controle2 decimal(18,4) = NULL,
+@N_Controle int = NULL,
 @N_Controle_Recebimento int = NULL,
 @Automático varchar(255) = NULL,
 @Multiplo bit = NULL,
 @NGuid varchar(255) = NULL,
-@p32 datetime = NULL,
+@DataAtualizacao datetime = NULL,
 @Data_Emissao_Novo datetime = NULL
 AS
-INSERT INTO [Livro Caixa] ([Entrada], [Saida], [Saldo], [Cheque], [Número Documento], [Código Conta], [Histórico1], [Histórico2], [Histórico3], [Loja], [Plano de Contas2], [Código Barras], [Compensado], [Valor Original], [Fornecedor], [Transfere], [N Controle Recebimento], [Automático], [Data Emissao Novo]) VALUES (@Entrada, @Saida, @Saldo, @Cheque, @Número_Documento, @Código_Conta, @Histórico1, @Histórico2, @Histórico3, @Loja, @Plano_de_Contas2, @Código_Barras, @Compensado, @Valor_Original, @Fornecedor, @Transfere, @N_Controle_Recebimento, @Automático, @Data_Emissao_Novo)
+-- @Controle: the place of an entry put before later ones (Livro_Caixa_Update_Controle made room); none: after the account's last
+IF @Controle IS NULL OR @Controle = 0
+SELECT @Controle = ISNULL(MAX([Controle]), 0) + 1 FROM [Livro Caixa] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja
+INSERT INTO [Livro Caixa] ([Controle], [Data Lançamento], [Data Emissão], [Entrada], [Saida], [Saldo], [Banco], [Cheque], [Número Documento], [Extorno], [Operador], [Código Conta], [Histórico1], [Histórico2], [Histórico3], [NumeroDocumento], [Código Contábil], [Descrição Contábil], [Loja], [Plano de Contas], [Plano de Contas2], [Código Barras], [Compensado], [Valor Original], [Fornecedor], [Transfere], [N Controle], [N Controle Recebimento], [Automático], [Múltiplo], [GUID], [Data Atualização], [Data Emissao Novo], [Deletado])
+VALUES (@Controle, @Lancamento, @Emissao, @Entrada, @Saida, @Saldo, @Banco, @Cheque, @Documento, @Extorno, @Operador, @Código_Conta, @Histórico1, @Histórico2, @Histórico3, @NumeroDocumento, @CodigoContabil, @DescricaoContabil, @Loja, @PlanoContas1, @Plano_de_Contas2, @Código_Barras, @Compensado, @Valor_Original, @Fornecedor, @Transfere, @N_Controle, @N_Controle_Recebimento, @Automático, @Multiplo, @NGuid, @DataAtualizacao, @Data_Emissao_Novo, 0)
 GO
 CREATE PROCEDURE [Livro_Caixa_Recalcula_Saldo]
-@Retorno1 datetime = NULL,
+@DataLancamento datetime = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL,
 @ValorDiferenca decimal(18,4) = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the entries after the one changed carry the difference in their balance
+UPDATE [Livro Caixa] SET [Saldo] = ISNULL([Saldo], 0) + @ValorDiferenca
+WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [Data Lançamento] > @DataLancamento AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Lojas]
 AS
-SELECT * FROM [Livro Caixa]
+SELECT [NOME LOJA] AS [Nome Loja], [Código Loja] FROM [Lojas] ORDER BY [Código Loja]
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Registro]
-@Controle varchar(255) = NULL,
+@Controle int = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Controle IS NULL OR [Controle] = @Controle) AND (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Livro Caixa] WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Registro_Maximo]
-@NomeConta decimal(18,4) = NULL,
+@CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT TOP 1 * FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 ORDER BY [Controle] DESC
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Saldo]
 @Código_Conta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT ISNULL(SUM(ISNULL([Entrada], 0) - ISNULL([Saida], 0)), 0) AS [Saldo Atual] FROM [Livro Caixa] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Livro_Caixa_Seleciona_Saldo_Limite_Entrada_Saida]
-@NomeConta decimal(18,4) = NULL
+@CodigoConta int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa]
+-- the balance of every entry, the account's limit, and the entries not yet cleared (compensated)
+DECLARE @Saldo decimal(18,4)
+DECLARE @Limite decimal(18,4)
+DECLARE @Entradas decimal(18,4)
+DECLARE @Saidas decimal(18,4)
+SELECT @Saldo = ISNULL(SUM(ISNULL([Entrada], 0) - ISNULL([Saida], 0)), 0) FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+SELECT @Entradas = ISNULL(SUM(ISNULL([Entrada], 0)), 0), @Saidas = ISNULL(SUM(ISNULL([Saida], 0)), 0) FROM [Livro Caixa] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 AND ISNULL([Compensado], 0) = 0
+SELECT @Limite = ISNULL(MAX([Limite]), 0) FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND ([Loja] = @Loja OR [Loja] IS NULL)
+SELECT @Saldo AS [Saldo Atual], @Limite AS [Limite], @Entradas AS [Entradas Abertas], @Saidas AS [Saidas Abertas], @Saldo + @Limite AS [Saldo]
 GO
 CREATE PROCEDURE [Livro_Caixa_Update]
-@Controle varchar(255) = NULL,
+@Controle int = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL,
 @Data_Emissão datetime = NULL,
 @Entrada decimal(18,4) = NULL,
-@Saida bit = NULL,
-@p7 varchar(255) = NULL,
+@Saida decimal(18,4) = NULL,
+@Banco varchar(255) = NULL,
 @Cheque varchar(255) = NULL,
-@Número_Documento int = NULL,
+@Documento varchar(255) = NULL,
 @Extorno bit = NULL,
 @Operador varchar(255) = NULL,
 @Histórico1 varchar(255) = NULL,
@@ -11031,28 +11323,33 @@ CREATE PROCEDURE [Livro_Caixa_Update]
 @DescricaoContabil varchar(255) = NULL,
 @PlanoContas1 varchar(255) = NULL,
 @Plano_de_Contas2 varchar(255) = NULL,
-@Código_Barras float = NULL,
+@Código_Barras varchar(255) = NULL,
 @Compensado bit = NULL,
 @Valor_Original decimal(18,4) = NULL,
 @Fornecedor varchar(255) = NULL,
-@p24 datetime = NULL,
+@DataAtualizacao datetime = NULL,
 @EmissaoNova datetime = NULL
 AS
-UPDATE [Livro Caixa] SET [Data Emissão] = @Data_Emissão, [Entrada] = @Entrada, [Saida] = @Saida, [Cheque] = @Cheque, [Histórico1] = @Histórico1, [Histórico2] = @Histórico2, [Histórico3] = @Histórico3, [Plano de Contas2] = @Plano_de_Contas2, [Compensado] = @Compensado, [Valor Original] = @Valor_Original, [Fornecedor] = @Fornecedor WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja AND [Número Documento] = @Número_Documento AND [Código Barras] = @Código_Barras
+UPDATE [Livro Caixa] SET [Data Emissão] = @Data_Emissão, [Entrada] = @Entrada, [Saida] = @Saida, [Banco] = @Banco, [Cheque] = @Cheque, [Número Documento] = @Documento, [Extorno] = @Extorno, [Operador] = @Operador, [Histórico1] = @Histórico1, [Histórico2] = @Histórico2, [Histórico3] = @Histórico3, [NumeroDocumento] = @NumeroDocumento, [Código Contábil] = @CodigoContabil, [Descrição Contábil] = @DescricaoContabil, [Plano de Contas] = @PlanoContas1, [Plano de Contas2] = @Plano_de_Contas2, [Código Barras] = @Código_Barras, [Compensado] = @Compensado, [Valor Original] = @Valor_Original, [Fornecedor] = @Fornecedor, [Data Atualização] = @DataAtualizacao, [Data Emissao Novo] = @EmissaoNova
+WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Livro_Caixa_Verifica_Automatico]
-@Controle varchar(255) = NULL,
+@Controle int = NULL,
 @Código_Conta int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Controle IS NULL OR [Controle] = @Controle) AND (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT [Automático], [N Controle], [N Controle Recebimento], [Entrada], [Saida] FROM [Livro Caixa] WHERE [Controle] = @Controle AND [Código Conta] = @Código_Conta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Livro_Caixa_Verifica_Data_Superior]
 @Código_Conta int = NULL,
 @Loja int = NULL,
 @Atual datetime = NULL
 AS
-SELECT * FROM [Livro Caixa] WHERE (@Código_Conta IS NULL OR [Código Conta] = @Código_Conta) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the first entry dated after @Atual (its place and the balance before it); none: Controle 0
+IF EXISTS (SELECT 1 FROM [Livro Caixa] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 AND [Data Lançamento] > @Atual)
+SELECT TOP 1 [Controle], [Saldo] FROM [Livro Caixa] WHERE [Código Conta] = @Código_Conta AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 AND [Data Lançamento] > @Atual ORDER BY [Data Lançamento], [Controle]
+ELSE
+SELECT 0 AS [Controle], 0 AS [Saldo]
 GO
 CREATE PROCEDURE [LivrosFiscais_Insert]
 @DiaMes datetime = NULL,
@@ -11118,7 +11415,7 @@ CREATE PROCEDURE [LivrosFiscais_Insert]
 @p61 bit = NULL,
 @ModoSistema bit = NULL
 AS
-INSERT INTO [Livros Fiscais] ([Nº Serie ECF], [EmitirLeituraMensal], [Loja], [Nº Caixa]) VALUES (@Nº_Serie_ECF, @EmitirLeituraMensal, @Loja, @Nº_Caixa)
+INSERT INTO [Livros Fiscais] ([Nº Serie ECF], [EmitirLeituraMensal], [Loja], [Nº Caixa], [Operador], [Manual]) VALUES (@Nº_Serie_ECF, @EmitirLeituraMensal, @Loja, @Nº_Caixa, @Operador, @Manual)
 GO
 CREATE PROCEDURE [Lojas_Carrega_Grade]
 AS
@@ -11924,45 +12221,83 @@ AS
 INSERT INTO [Operacao Central de Entrega] ([Nº Cupom], [Loja Destino], [Saida de Motoqueiro], [Cancelamento de Saida de Motoqueiro], [Cancelamento de Retirada Balcao], [Bloqueio do Pedido], [Pedido Bloqueado], [Pedido Nao Bloqueado], [Pedido Expedido], [Desbloqueio do Pedido]) VALUES (@NumeroCupom, @NumeroLoja, @SaidaEntregador, @SaidaCancelamento, @RetiradaCancelamento, @BloqueiaPedido, @Pedido_Bloqueado, @Pedido_Nao_Bloqueado, @Pedido_Expedido, @PedidoDesbloqueia)
 GO
 CREATE PROCEDURE [ORCAMENTO_Excluir_Item]
-@Orcamento_Atual decimal(18,4) = NULL,
-@lst_Produto decimal(18,4) = NULL
+@NumeroOrcamento int = NULL,
+@Sequencial int = NULL
 AS
-DELETE FROM [ORCAMENTO] WHERE [Orcamento Atual] = @Orcamento_Atual AND [lst Produto] = @lst_Produto
+-- the item stays in the quote, cancelled; the quote's totals leave it out
+UPDATE [ITEM_ORCAMENTO] SET [CANCELADO] = 1, [DT_ALTERACAO] = GETDATE() WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND [SEQ_ITEM_ORCAMENTO] = @Sequencial
+UPDATE [ORCAMENTO] SET
+[SUBTOTAL] = (SELECT ISNULL(SUM([QUANTIDADE] * [PRECO]), 0) FROM [ITEM_ORCAMENTO] WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND ISNULL([CANCELADO], 0) = 0),
+[DESCONTO] = (SELECT ISNULL(SUM(ISNULL([DESCONTO], 0) + ISNULL([DescontoSocioTorcedor], 0)), 0) FROM [ITEM_ORCAMENTO] WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND ISNULL([CANCELADO], 0) = 0),
+[DTALTERACAO] = GETDATE()
+WHERE [ID_ORCAMENTO] = @NumeroOrcamento
+UPDATE [ORCAMENTO] SET [TOTAL] = [SUBTOTAL] - [DESCONTO] + ISNULL([VALOR_ENTREGA], 0) WHERE [ID_ORCAMENTO] = @NumeroOrcamento
+SELECT @Sequencial AS [SEQ_ITEM_ORCAMENTO]
 GO
 CREATE PROCEDURE [ORCAMENTO_Inserir]
-@Orcamento_Atual decimal(18,4) = NULL,
-@OrcamentoAtual varchar(255) = NULL,
-@OPERADOR varchar(255) = NULL,
-@OrcamentoAtual2 varchar(255) = NULL,
-@OrcamentoAtual3 varchar(255) = NULL
+@CodigoCliente int = NULL,
+@CodigoLoja int = NULL,
+@Operador varchar(255) = NULL,
+@EstadoOrcamento int = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [ORCAMENTO] ([Orcamento Atual], [OPERADOR]) VALUES (@Orcamento_Atual, @OPERADOR)
+-- a new quote, issued as a DAV (DAV_EMITIDOS) in the customer's name; answers the quote's number
+DECLARE @NumeroOrcamento int
+DECLARE @NumeroDAV int
+INSERT INTO [ORCAMENTO] ([Código Cliente], [Código Loja], [OPERADOR_CAD], [OPERADOR_ALT], [ESTADO_ORCAMENTO], [GuidVenda], [DTCADASTRO], [DTALTERACAO], [SUBTOTAL], [DESCONTO], [TOTAL], [VALOR_ENTREGA])
+VALUES (@CodigoCliente, @CodigoLoja, @Operador, @Operador, @EstadoOrcamento, @GuidVenda, GETDATE(), GETDATE(), 0, 0, 0, 0)
+SELECT @NumeroOrcamento = SCOPE_IDENTITY()
+SELECT @NumeroDAV = ISNULL(MAX([id_dav]), 0) + 1 FROM [DAV_EMITIDOS]
+INSERT INTO [DAV_EMITIDOS] ([id_dav], [ID_REFERENCIA], [NM_ADQUIRENTE])
+SELECT @NumeroDAV, @NumeroOrcamento, MAX([Nome Cliente]) FROM [Clientes] WHERE [Código Cliente] = @CodigoCliente AND [Loja] = @CodigoLoja
+UPDATE [ORCAMENTO] SET [ID_DAV] = @NumeroDAV WHERE [ID_ORCAMENTO] = @NumeroOrcamento
+SELECT @NumeroOrcamento AS [ID_ORCAMENTO]
 GO
 CREATE PROCEDURE [ORCAMENTO_Inserir_Item]
-@Orcamento_Atual decimal(18,4) = NULL,
-@OrcamentoAtual varchar(255) = NULL,
-@Código_Produto float = NULL,
-@Item_Atual decimal(18,4) = NULL,
-@Valor_Desconto decimal(18,4) = NULL,
-@ItemAtual decimal(18,4) = NULL,
-@OPERADOR varchar(255) = NULL,
-@ItemAtual2 decimal(18,4) = NULL,
+@NumeroOrcamento int = NULL,
+@CodigoLoja int = NULL,
+@CodigoProduto float = NULL,
+@Quantidade decimal(18,4) = NULL,
+@ValorDesconto decimal(18,4) = NULL,
+@TipoNota int = NULL,
+@Operador varchar(255) = NULL,
+@PrecoVenda decimal(18,4) = NULL,
 @DescontoSocioTorcedor decimal(18,4) = NULL,
-@OrcamentoAtual2 varchar(255) = NULL
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [ORCAMENTO] ([Orcamento Atual], [Código Produto], [Item Atual], [Valor Desconto], [OPERADOR], [DescontoSocioTorcedor]) VALUES (@Orcamento_Atual, @Código_Produto, @Item_Atual, @Valor_Desconto, @OPERADOR, @DescontoSocioTorcedor)
+-- an item of the quote, with the product's name; the quote's totals follow; answers the item's sequence
+DECLARE @Sequencial int
+INSERT INTO [ITEM_ORCAMENTO] ([ID_ORCAMENTO], [Código Loja], [Código Produto], [Nome Produto], [QUANTIDADE], [PRECO], [DESCONTO], [DescontoSocioTorcedor], [ID_TIPO_NOTA], [OPERADOR], [DT_ALTERACAO], [CANCELADO], [ESTOQUE ONLINE], [GuidVenda])
+SELECT @NumeroOrcamento, @CodigoLoja, @CodigoProduto, MAX([Nome Produto]), @Quantidade, @PrecoVenda, ISNULL(@ValorDesconto, 0), @DescontoSocioTorcedor, @TipoNota, @Operador, GETDATE(), 0, ISNULL(MAX(CAST([Estoque OnLine] AS int)), 0), @GuidVenda
+FROM [Estoque] WHERE [Código Produto] = @CodigoProduto AND [Loja] = @CodigoLoja
+SELECT @Sequencial = SCOPE_IDENTITY()
+UPDATE [ORCAMENTO] SET
+[SUBTOTAL] = (SELECT ISNULL(SUM([QUANTIDADE] * [PRECO]), 0) FROM [ITEM_ORCAMENTO] WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND ISNULL([CANCELADO], 0) = 0),
+[DESCONTO] = (SELECT ISNULL(SUM(ISNULL([DESCONTO], 0) + ISNULL([DescontoSocioTorcedor], 0)), 0) FROM [ITEM_ORCAMENTO] WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND ISNULL([CANCELADO], 0) = 0),
+[OPERADOR_ALT] = @Operador, [DTALTERACAO] = GETDATE()
+WHERE [ID_ORCAMENTO] = @NumeroOrcamento
+UPDATE [ORCAMENTO] SET [TOTAL] = [SUBTOTAL] - [DESCONTO] + ISNULL([VALOR_ENTREGA], 0) WHERE [ID_ORCAMENTO] = @NumeroOrcamento
+SELECT @Sequencial AS [SEQ_ITEM_ORCAMENTO]
 GO
 CREATE PROCEDURE [ORCAMENTO_Listar]
 @ID_ORCAMENTO int = NULL,
-@LOJA int = NULL
+@LOJA int = NULL,
+@ID_DAV int = NULL
 AS
-SELECT * FROM [ORCAMENTO] WHERE (@ID_ORCAMENTO IS NULL OR [ID_ORCAMENTO] = @ID_ORCAMENTO) AND (@LOJA IS NULL OR [Código Loja] = @LOJA)
+-- the store's quotes (newest first), or the one of a quote number or of a DAV number
+SELECT O.[ID_ORCAMENTO], O.[Código Loja], ISNULL(O.[Código Cliente], 0) AS [Código Cliente], ISNULL((SELECT MAX(C.[Nome Cliente]) FROM [Clientes] C WHERE C.[Código Cliente] = O.[Código Cliente] AND C.[Loja] = O.[Código Loja]), '') AS [Nome Cliente],
+ISNULL(O.[ESTADO_ORCAMENTO], 0) AS [ESTADO_ORCAMENTO], ISNULL(O.[SUBTOTAL], 0) AS [SUBTOTAL], ISNULL(O.[DESCONTO], 0) AS [DESCONTO], ISNULL(O.[TOTAL], 0) AS [TOTAL], ISNULL(O.[VALOR_ENTREGA], 0) AS [VALOR_ENTREGA],
+O.[DOCUMENTO_CLIENTE], O.[GuidVenda], O.[ID_DAV], O.[DTCADASTRO], O.[DTALTERACAO], O.[OPERADOR_CAD], O.[OPERADOR_ALT]
+FROM [ORCAMENTO] O
+WHERE O.[Código Loja] = @LOJA AND (@ID_ORCAMENTO IS NULL OR O.[ID_ORCAMENTO] = @ID_ORCAMENTO) AND (@ID_DAV IS NULL OR O.[ID_DAV] = @ID_DAV)
+ORDER BY O.[ID_ORCAMENTO] DESC
 GO
 CREATE PROCEDURE [ORCAMENTO_TOTAIS]
-@Orcamento_Atual decimal(18,4) = NULL,
-@Código_Loja int = NULL
+@NumeroOrcamento int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [ORCAMENTO] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT ISNULL([SUBTOTAL], 0) AS [SUBTOTAL], ISNULL([DESCONTO], 0) AS [DESCONTO], ISNULL([VALOR_ENTREGA], 0) AS [VALOR_ENTREGA], ISNULL([TOTAL], 0) AS [TOTAL]
+FROM [ORCAMENTO] WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [P_AtualizarDadosProduto]
 @codigoProduto float = NULL,
@@ -12048,7 +12383,7 @@ GO
 CREATE PROCEDURE [p_Obter_Loja_Por_ID]
 @LOJA int = NULL
 AS
-SELECT * FROM [Lojas] WHERE (@LOJA IS NULL OR [Loja] = @LOJA)
+SELECT * FROM [Lojas] WHERE (@LOJA IS NULL OR [Código Loja] = @LOJA)
 GO
 CREATE PROCEDURE [Pagamento_Seleciona_Cartoes_Credito]
 @Loja int = NULL,
@@ -12490,15 +12825,16 @@ AS
 INSERT INTO [Poduto Marketing] ([Codigo], [Numero Dia], [Loja]) VALUES (@Codigo, @Numero_Dia, @Loja)
 GO
 CREATE PROCEDURE [Pontos_Franquia_Inserir_Registro]
-@p1 datetime = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
+@DataLancamento datetime = NULL,
+@Operador varchar(255) = NULL,
 @Código_Loja int = NULL,
-@Data datetime = NULL,
-@CodigoMotivo decimal(18,4) = NULL,
+@DataPontuacao datetime = NULL,
+@CodigoMotivo int = NULL,
 @NomeMotivo varchar(255) = NULL,
 @QtdePontos decimal(18,4) = NULL
 AS
-INSERT INTO [Pontos Franquia] ([Código Loja]) VALUES (@Código_Loja)
+INSERT INTO [Pontos Franquia] ([Data Lançamento], [Operador], [Código Loja], [Data Pontuação], [Código Motivo], [Nome Motivo], [Quantidade Ponto])
+VALUES (@DataLancamento, @Operador, @Código_Loja, @DataPontuacao, @CodigoMotivo, @NomeMotivo, @QtdePontos)
 GO
 CREATE PROCEDURE [Portaria_Update_Produto]
 @Mesa decimal(18,4) = NULL,
@@ -12520,11 +12856,6 @@ CREATE PROCEDURE [Proc_Rel_12_ProdutoCMV]
 @SelecaoLojas varchar(255) = NULL
 AS
 SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data/Hora Venda] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
-GO
-CREATE PROCEDURE [Proc_Rel_1_VendasProdutos]
-@DataInicio varchar(255) = NULL
-AS
-SELECT * FROM [Movimentação]
 GO
 CREATE PROCEDURE [Proc_Rel_21_ContasAPagar]
 @Data1 datetime = NULL,
@@ -13158,11 +13489,7 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @Repique bit = NULL,
 @ChequeRG2 varchar(255) = NULL,
 @PagtoPendura bit = NULL,
-@null varchar(255) = NULL,
-@COO varchar(255) = NULL,
-@Nothing decimal(18,4) = NULL,
-@COO2 decimal(18,4) = NULL,
-@Nothing2 decimal(18,4) = NULL,
+@COO decimal(18,4) = NULL,
 @CodigoCliente decimal(18,4) = NULL,
 @VariosCartoes bit = NULL,
 @arzCRE bit = NULL,
@@ -13180,19 +13507,11 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @expLive bit = NULL,
 @NomeTelaBalcao varchar(255) = NULL,
 @GuidNfe varchar(255) = NULL,
-@NULL2 varchar(255) = NULL,
 @Data datetime = NULL,
-@CooConferenciaConta varchar(255) = NULL,
-@p56 varchar(255) = NULL,
-@Config_Perifericos_Serie_ECF varchar(255) = NULL,
+@CooConferenciaConta decimal(18,4) = NULL,
 @SerieFiscal varchar(255) = NULL,
 @NumeroSerieECFConferenciaConta varchar(255) = NULL,
-@NULL3 varchar(255) = NULL,
-@NULL4 varchar(255) = NULL,
-@Config_Perifericos_Serie_ECF2 varchar(255) = NULL,
-@NULL5 varchar(255) = NULL,
-@p64 bit = NULL,
-@p65 bit = NULL,
+@VendaNFCe bit = NULL,
 @GuidVenda varchar(255) = NULL,
 @CodigoIntegracao decimal(18,4) = NULL,
 @CodigoExterno varchar(255) = NULL,
@@ -13200,7 +13519,9 @@ CREATE PROCEDURE [Recebimento_Inserir_Caixa]
 @VendaSAT bit = NULL,
 @chaveCFe varchar(255) = NULL
 AS
-INSERT INTO [Recebimentos] ([Valor Líquido], [Tipo Pagamento], [Compensado], [Operador], [Loja], [Cartão], [Ticket], [Data Caixa], [Data]) VALUES (@Valor_Líquido, @Tipo_Pagamento, @Compensado, @Operador, @Loja, @Cartão, @Ticket, @Data_Caixa, @Data)
+-- one argument per value CaixaInsertPagamento sends, in its order
+-- unused: @CupomNumero @Pessoas @Banco @Cheque @Telefone @ChequeRG @arzDEL @mEsa @arzSangria @ToShortTimeString @arzBAL @Entregador @TempoEntrega @TempoPreparo @Repique @ChequeRG2 @PagtoPendura @COO @CodigoCliente @VariosCartoes @arzCRE @arzAssigned @ValorMaior @LojaCliente @Credor @OrdemNF @SerieNF @SubserieNF @TEF @Vinculado @MovDay @arzAUTO @expLive @NomeTelaBalcao @GuidNfe @CooConferenciaConta @SerieFiscal @NumeroSerieECFConferenciaConta @VendaNFCe @GuidVenda @CodigoIntegracao @CodigoExterno @PagoOnline @VendaSAT @chaveCFe ([Recebimentos] keeps the amount, type, dates, operator, period, store and register)
+INSERT INTO [Recebimentos] ([Data Operacao], [Valor Líquido], [Valor Total], [Tipo Pagamento], [Data Vencimento], [Compensado], [Operador], [Período], [Loja], [Cartão], [Ticket], [Nº Caixa], [Data Caixa], [Data]) VALUES (@DayHour, @Valor_Líquido, @ValorBruto, @Tipo_Pagamento, @VencimentoDay, @Compensado, @Operador, @ConfigPeriodo, @Loja, @Cartão, @Ticket, @CaixaNumero, @Data_Caixa, ISNULL(@Data, @DayHour))
 GO
 CREATE PROCEDURE [Recebimento_Inserir_Composicoes]
 @Código_Produto float = NULL,
@@ -13501,22 +13822,24 @@ GO
 CREATE PROCEDURE [Sangrias_Local_Insert]
 @OperacaoData datetime = NULL,
 @Valor decimal(18,4) = NULL,
-@Tipo_Pagamento int = NULL,
+@Tipo_Pagamento varchar(255) = NULL,
 @Cupom decimal(18,4) = NULL,
 @Operador varchar(255) = NULL,
-@Periodo decimal(18,4) = NULL,
+@Periodo varchar(255) = NULL,
 @Código_Loja int = NULL,
-@Caixa decimal(18,4) = NULL,
+@Caixa int = NULL,
 @diaCaixa datetime = NULL,
 @GravarMoviment bit = NULL,
-@COO decimal(18,4) = NULL,
+@COO int = NULL,
 @FrmVenda varchar(255) = NULL,
 @DiaECF datetime = NULL,
 @NumeroECF varchar(255) = NULL,
 @SerieECF varchar(255) = NULL,
 @Explique varchar(255) = NULL
 AS
-INSERT INTO [Sangrias Local] ([Tipo Pagamento], [Código Loja]) VALUES (@Tipo_Pagamento, @Código_Loja)
+-- unused: @GravarMoviment
+INSERT INTO [Sangrias Local] ([Data/Hora], [Valor], [Tipo Pagamento], [Nº Cupom], [Operador], [Período], [Código Loja], [Nº Caixa], [Data Caixa], [COO], [Tela], [Data Movimento ECF], [Número ECF], [Série ECF], [Motivo])
+VALUES (@OperacaoData, @Valor, @Tipo_Pagamento, @Cupom, @Operador, @Periodo, @Código_Loja, @Caixa, @diaCaixa, @COO, @FrmVenda, @DiaECF, @NumeroECF, @SerieECF, @Explique)
 GO
 CREATE PROCEDURE [Selecao_Vendas_Verifica_Caixa_Finalizado]
 AS
@@ -13898,12 +14221,12 @@ AS
 INSERT INTO [Transferencia Mesa ECF] ([Quantidade], [Preço], [Loja], [Nº Caixa]) VALUES (@Quantidade, @Preço, @Loja, @Nº_Caixa)
 GO
 CREATE PROCEDURE [Muda_Situacao_Mesa]
-@Situacao varchar(50) = NULL,
-@Mesa int = NULL,
-@COO varchar(50) = NULL,
-@SerieECF varchar(100) = NULL
+@Situacao_1 varchar(50) = NULL,
+@Mesa_2 int = NULL,
+@CooConferenciaConta_3 varchar(50) = NULL,
+@NumeroSerieECFConferenciaConta_4 varchar(100) = NULL
 AS
-UPDATE [Movimentação] SET [Situação] = @Situacao WHERE [Mesa] = @Mesa
+UPDATE [Movimentação] SET [Situação] = @Situacao_1 WHERE [Mesa] = @Mesa_2
 GO
 CREATE PROCEDURE [Seleciona_Sequencia_Mesa]
 @Mesa int = NULL
