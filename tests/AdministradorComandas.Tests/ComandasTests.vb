@@ -84,7 +84,7 @@ Public Class ComandasTests
     Public Sub ConfiguracaoEConsultaDoColetor()
         Configura()
         Assert.Equal("LOJA 1", Solicita("Configuracoes7.txt", "Lojas" & vbCrLf & "NOME LOJA").Split({vbCrLf}, StringSplitOptions.None)(0))
-        Dim linhas = Solicita("Retorno7.txt", "Razão Social" & vbCrLf & "SELECT [Razão Social] FROM [Lojas] WHERE [Código Loja] = 1").Split({vbCrLf}, StringSplitOptions.None)
+        Dim linhas = Solicita("Retorno7.txt", "NOME LOJA" & vbCrLf & "SELECT [NOME LOJA] FROM [Lojas] WHERE [Código Loja] = 1").Split({vbCrLf}, StringSplitOptions.None)
         Assert.Equal("1", linhas(0))
         Assert.Equal("LOJA 1", linhas(1))
     End Sub
