@@ -11996,8 +11996,9 @@ AS
 SELECT * FROM [Movimentação]
 GO
 CREATE PROCEDURE [Movimentacao_Seleciona_Agrupada_Principal]
+@Mesa int = NULL
 AS
-SELECT * FROM [Movimentação]
+SELECT [Mesa Principal] FROM [Mesas Agrupadas] WHERE [Mesa Agrupada] = @Mesa
 GO
 CREATE PROCEDURE [Movimentacao_Seleciona_Cancela_F8_ECFR]
 @arzMesa decimal(18,4) = NULL,
@@ -14345,6 +14346,7 @@ CREATE PROCEDURE [Vendas_Deleta_Produto_Movimentacao]
 @Encerrado bit = NULL,
 @EspecialDelete bit = NULL
 AS
+-- unused: @Encerrado, @EspecialDelete (the caller's mode and special-sale flag; the item goes by its table and item counter)
 DELETE FROM [Movimentação] WHERE [MESA] = @arzMesa AND [Contador Inteiros] = @Contador
 GO
 CREATE PROCEDURE [Vendas_Especiais_Insert]
@@ -14492,8 +14494,9 @@ AS
 SELECT * FROM [Movimentação]
 GO
 CREATE PROCEDURE [Vendas_Seleciona_Mesa_Agrupada]
+@Mesa int = NULL
 AS
-SELECT * FROM [Movimentação]
+SELECT [Mesa Agrupada] FROM [Mesas Agrupadas] WHERE [Mesa Principal] = @Mesa
 GO
 CREATE PROCEDURE [Vendas_Seleciona_Ultimo_Atendente]
 @MESA int = NULL,

@@ -84,7 +84,7 @@ Public Class ComandasTests
     Public Sub ConfiguracaoEConsultaDoColetor()
         Configura()
         Assert.Equal("LOJA 1", Solicita("Configuracoes7.txt", "Lojas" & vbCrLf & "NOME LOJA").Split({vbCrLf}, StringSplitOptions.None)(0))
-        Dim linhas = Solicita("Retorno7.txt", "Razão Social" & vbCrLf & "SELECT [Razão Social] FROM [Lojas] WHERE [Código Loja] = 1").Split({vbCrLf}, StringSplitOptions.None)
+        Dim linhas = Solicita("Retorno7.txt", "NOME LOJA" & vbCrLf & "SELECT [NOME LOJA] FROM [Lojas] WHERE [Código Loja] = 1").Split({vbCrLf}, StringSplitOptions.None)
         Assert.Equal("1", linhas(0))
         Assert.Equal("LOJA 1", linhas(1))
     End Sub
@@ -151,6 +151,30 @@ Public Class ComandasTests
             Assert.Contains(linhas, Function(l) l.StartsWith(CStr(Mesa)) AndAlso l.Contains("CONSUMINDO"))
         Finally
             Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        End Try
+    End Sub
+
+    ' J-001-6: a handheld asks for a table's bill: the account is closed with the people it sends
+    ' (lines: terminal, sector, sale type, table, people, people for the account, consumption, ...)
+    <Fact>
+    Public Sub ContaFechaAMesa()
+        Configura()
+        Dim comCls = CType(Modulo.GetField("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
+        comCls.ComPrint = False
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço], [Data/Hora], [descontoSocioTorcedor], [Valor Desconto]) VALUES " &
+                          "(" & Mesa & ", 1, '101', 'CHOPP 300ML', 2, 8.5, 1, 1, GETDATE(), 0, 0)")
+        Try
+            Dim resposta As String = ""
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() resposta = Solicita("Conta7.txt", "7" & vbCrLf & "1" & vbCrLf & "MESA" & vbCrLf & Mesa & vbCrLf & "2" & vbCrLf & "2" & vbCrLf & "0" & vbCrLf & "0" & vbCrLf & "" & vbCrLf & "False" & vbCrLf & "0"))
+            Assert.True(resposta.StartsWith("1"), resposta & " | " & String.Join(" | ", mensagens))
+            Dim conta = Ambiente.Consulta("SELECT [Nº Pessoas] FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+            Assert.Equal(1, conta.Rows.Count)
+            Assert.Equal(2, CInt(conta.Rows(0)(0)))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
         End Try
     End Sub
 

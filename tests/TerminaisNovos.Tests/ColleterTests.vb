@@ -118,4 +118,78 @@ Public Class ColleterTests
             tela.Dispose()
         End Try
     End Sub
+
+    ' J-073-6: F3 with a table typed is its bill check: the terminal is shown the table's first item
+    <Fact>
+    Public Sub ConferenciaMostraItemDaMesa()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço]) VALUES " &
+                          "(" & Mesa & ", 1, '" & Produto & "', 'REFRIGERANTE MT', 2, 6.5, 1, 1)")
+        Dim tela = Host()
+        Try
+            Dim log = Teclas(tela, "1 2 BOOT", "1 5 " & Mesa)
+            Dim conferencia = log.Substring(log.LastIndexOf("T1 ->"))
+            Assert.True(conferencia.Contains("REFRIGERANTE MT"), log)
+        Finally
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        End Try
+    End Sub
+
+    ' J-073-4: F1 with a table typed closes its account with the number of people typed next
+    <Fact>
+    Public Sub F1FechaContaDaMesa()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço], [Data/Hora]) VALUES " &
+                          "(" & Mesa & ", 1, '" & Produto & "', 'REFRIGERANTE MT', 2, 6.5, 1, 1, GETDATE())")
+        Dim tela = Host()
+        Try
+            Dim log = Teclas(tela, "1 2 BOOT", "1 3 " & Mesa, "1 0 2")
+            Dim conta = Ambiente.Consulta("SELECT [Nº Pessoas] FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+            Assert.True(conta.Rows.Count = 1, log)
+            Assert.Equal(2, CInt(conta.Rows(0)(0)))
+        Finally
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+        End Try
+    End Sub
+
+    ' J-073-5: F2 with a table typed transfers it: its items move to the table typed next
+    <Fact>
+    Public Sub F2TransfereMesa()
+        Const Destino As Integer = 9252
+        Dim cripto As New ClasseSegurancaInterna
+        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & cripto.CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (" & Mesa & ", " & Destino & ")")
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço], [Data/Hora]) VALUES " &
+                          "(" & Mesa & ", 1, '" & Produto & "', 'REFRIGERANTE MT', 2, 6.5, 1, 1, GETDATE())")
+        Dim tela = Host()
+        Try
+            ' the terminal's transfer is allowed in Terminais.ini, as the settings program writes it
+            File.WriteAllLines(Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Terminais.ini"), {"[OPERACOES TERMINAL 1]", "Transferencia=1"})
+            Dim log = Teclas(tela, "1 2 BOOT", "1 4 " & Mesa, "1 0 " & Destino, "1 0 1", "1 0 4321")
+            Assert.True(Ambiente.Consulta("SELECT * FROM [Movimentação] WHERE [Mesa] = " & Destino).Rows.Count = 1, log)
+            Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Movimentação] WHERE [Mesa] = " & Mesa).Rows.Count)
+        Finally
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (" & Mesa & ", " & Destino & ")")
+        End Try
+    End Sub
+
+    ' J-073-1: the Colleter hub is driven from start to close: a terminal's start is answered with
+    ' the table prompt, and shutting the terminals closes the hub's port
+    <Fact>
+    Public Sub HubColleterIniciadoEFechado()
+        Dim tela = Host()
+        Try
+            Dim log = Teclas(tela, "1 2 BOOT")
+            Assert.Contains("T1 <- MESA:", log)
+            Modulo.GetMethod("EncerraTerminais").Invoke(Nothing, {1S, Lista(tela)})
+            Assert.Contains("hub COM0 fechado", File.ReadAllText(Path.Combine(Ambiente.Pasta, "Tedhubvb.log")))
+        Finally
+            tela.Dispose()
+        End Try
+    End Sub
 End Class
