@@ -6591,7 +6591,13 @@ CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Cliente]
 @Texto_Busca varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cadastro Portaria] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the store's customers, or those whose column named in @Campo_BD holds @Texto_Busca
+SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+AND (@Campo_BD IS NULL
+OR (@Campo_BD = 'Código Cliente' AND [Código Cliente] = @Texto_Busca)
+OR (@Campo_BD = 'Telefone' AND [Telefone] = @Texto_Busca)
+OR (@Campo_BD = 'CPF' AND [CPF] = @Texto_Busca)
+OR (@Campo_BD = 'CNPJ' AND [CNPJ] = @Texto_Busca))
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Infos_Cartao]
 @Cartao decimal(18,4) = NULL
