@@ -1,0 +1,93 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' Sales (J-054-46..76): a quote (DAV), a table's tab, a counter sale, on a seeded customer and
+''' two seeded products of store 1.
+''' </summary>
+Public Class VendasTests
+    Implements IDisposable
+
+    Private Const Cliente As Integer = 99281
+    Private Const Produto1 As Integer = 992801
+    Private Const Produto2 As Integer = 992802
+
+    Public Sub New()
+        Tela.Retaguarda()
+        Limpa()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Telefone], [Nome Cliente], [Endereço], [Numero], [Bairro], [Taxa Entrega]) VALUES (" & Cliente & ", 1, '1133992801', 'TESTE VENDAS', 'RUA TESTE', 10, 'TESTE BAIRRO', 0)")
+        ' the delivery fee product (997) the quote and delivery screens need, where the store lacks it
+        Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 997 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (997, 'TESTE TAXA', 1, 1, 'F', 'UN')")
+        For Each p In {Produto1, Produto2}
+            Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+                              "VALUES (" & p & ", 'TESTE PRODUTO " & p & "', " & If(p = Produto1, "10", "2.5") & ", 1, 0, 'F', 1, 0, 100, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Licenca_Office = False
+        ComCLS.FrmVenda = Nothing
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [ITEM_ORCAMENTO] WHERE [ID_ORCAMENTO] IN (SELECT [ID_ORCAMENTO] FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente & "); " &
+                          "DELETE FROM [DAV_EMITIDOS] WHERE [ID_REFERENCIA] IN (SELECT [ID_ORCAMENTO] FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente & "); " &
+                          "DELETE FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente & "; " &
+                          "DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cliente & "; " &
+                          "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR [Nome Produto] = 'TESTE TAXA'")
+    End Sub
+
+    ' the prompt's Enter, as the operator presses it on the sale screen
+    Private Shared Sub Digita(ByVal tela As Form, ByVal texto As String)
+        If texto IsNot Nothing Then CType(Membro(tela, "txtInputDado"), Control).Text = texto
+        tela.GetType().GetMethod("AnalisaEnter", Flags).Invoke(tela, Nothing)
+        Application.DoEvents()
+    End Sub
+
+    ' J-054-69: a quote for a customer found by phone, two items, saved (the screen cleared) and
+    ' found again by its number with its items and total
+    <Fact>
+    Public Sub OrcamentoGravadoEReencontrado()
+        Dim numero As String = ""
+        Dim itens As Integer
+        Dim total As String = ""
+        ' the sales selector's choice "Orçamento"
+        ComCLS.FrmVenda = "Orcamento"
+        Dim mensagens = Tela.Abre(Of FRM_Orcamento)(Sub() FuncoesDados.FrmOrcamento(Nothing),
+            Sub(t)
+                Try
+                    Digita(t, "1133992801")
+                    For Each p In {Produto1, Produto2}
+                        Digita(t, CStr(p))      ' code
+                        Digita(t, Nothing)      ' note type: Venda
+                        Digita(t, Nothing)      ' the registered price
+                        Digita(t, "2")          ' quantity
+                    Next
+                    numero = CType(Membro(t, "lblNumPedido"), Control).Text
+                    Tela.Clica(t, "btnMenuGravaOrcamento")
+                    Assert.Equal(0, CType(Membro(t, "lstProduto"), ListView).Items.Count)
+                    ' Nº Orçamento: the quote comes back
+                    t.GetType().GetMethod("PesquisaOrcamento", Flags).Invoke(t, {CDbl(numero), False})
+                    itens = CType(Membro(t, "lstProduto"), ListView).Items.Count
+                    total = CType(Membro(t, "txtTotal"), Control).Text
+                    ' the screen closes only through Fim, with no quote on it
+                    Tela.Clica(t, "btnMenuGravaOrcamento")
+                    Tela.Clica(t, "btnFim")
+                Catch
+                    ' the screen refuses any other close: let the failed test's close through
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                    Throw
+                End Try
+            End Sub)
+        Assert.True(numero <> "", String.Join(" / ", mensagens))
+        Assert.True(itens = 2, itens & ": " & String.Join(" / ", mensagens))
+        Assert.Contains("25,00", total)
+        Dim linhas = Ambiente.Consulta("SELECT O.[TOTAL], O.[ID_DAV] FROM [ORCAMENTO] O WHERE O.[Código Cliente] = " & Cliente)
+        Assert.Equal(1, linhas.Rows.Count)
+        Assert.Equal(25D, CDec(linhas.Rows(0)("TOTAL")))
+        Assert.False(IsDBNull(linhas.Rows(0)("ID_DAV")))
+    End Sub
+
+End Class
