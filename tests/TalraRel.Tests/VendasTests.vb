@@ -90,4 +90,27 @@ Public Class VendasTests
         Assert.False(IsDBNull(linhas.Rows(0)("ID_DAV")))
     End Sub
 
+    ' a quantity of 0 is refused with its own message and the item stays off the quote
+    <Fact>
+    Public Sub OrcamentoRecusaQuantidadeZero()
+        ComCLS.FrmVenda = "Orcamento"
+        Dim itens As Integer = -1
+        Dim mensagens = Tela.Abre(Of FRM_Orcamento)(Sub() FuncoesDados.FrmOrcamento(Nothing),
+            Sub(t)
+                Try
+                    Digita(t, "1133992801")
+                    Digita(t, CStr(Produto1))
+                    Digita(t, Nothing)
+                    Digita(t, Nothing)
+                    Digita(t, "0")
+                    itens = CType(Membro(t, "lstProduto"), ListView).Items.Count
+                Finally
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Assert.Contains("Quantidade inválida!", mensagens)
+        Assert.Equal(0, itens)
+        Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente).Rows.Count)
+    End Sub
+
 End Class
