@@ -6,3 +6,9 @@ AS
 SELECT ISNULL((SELECT MAX([Taxa Entrega]) FROM [Clientes] WHERE [Código Cliente] = @Codigo_pessoa AND [Loja] = @Loja), 0) AS [Taxa],
 CAST(CASE WHEN EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 997 AND [Loja] = @Loja) THEN 1 ELSE 0 END AS bit) AS [Existe_Taxa]
 GO
+CREATE PROCEDURE [CarregaNumeroDeMesas]
+AS
+-- the tables (or cards, kept in the same column) open now
+SELECT COUNT(DISTINCT [MESA]) AS [Quantidade] FROM [Movimentação]
+WHERE ISNULL([Encerrado], 0) = 0 AND [MESA] IS NOT NULL AND [MESA] <> 0
+GO

@@ -18,7 +18,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
 #End Region
 
-    Private Sub Frm_Vendas_Mesas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Vendas_Mesas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If Configuracoes.Config.MODO_SISTEMA = Configuracoes.ModoSistema.PAF Then
             ' Only in PAF mode is the fiscal submenu added to barMenu; the created item is
