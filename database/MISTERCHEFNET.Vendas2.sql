@@ -12,3 +12,15 @@ AS
 SELECT COUNT(DISTINCT [MESA]) AS [Quantidade] FROM [Movimentação]
 WHERE ISNULL([Encerrado], 0) = 0 AND [MESA] IS NOT NULL AND [MESA] <> 0
 GO
+CREATE PROCEDURE [FuncionariosAcessoSelectSetores]
+@Usuario varchar(50) = NULL,
+@Loja int = NULL,
+@Tela varchar(100) = NULL
+AS
+-- the active sales sectors (of the screen @Tela, when named), each with the screen it opens
+-- unused: @Usuario @Loja (no rights table names the sectors; [SetoresVenda] keeps no store)
+SELECT [ID], [IDTIPOTELA] AS [IDTipoTela], [Ativo], [Tela], [Setor], [Tela] AS [TelaAcesso], [CorTela], [DataCriacao], [DataModificacao]
+FROM [SetoresVenda]
+WHERE ISNULL([Ativo], 0) = 1 AND (@Tela IS NULL OR [Tela] = @Tela)
+ORDER BY [IDTIPOTELA]
+GO

@@ -26,7 +26,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
     '--------------------------------------------------------------------
 
     Public Property GuidVendaGravar As System.Guid
-    Public Property comboDesconto As RenbeTia.Combo
+    Public Property comboDesconto As New RenbeTia.Combo
     Public Property ArmazenaObservacao As String
 
 
