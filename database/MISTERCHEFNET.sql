@@ -4700,6 +4700,7 @@ CREATE TABLE [ORCAMENTO] (
 [DTALTERACAO] datetime NULL,
 [OPERADOR_CAD] varchar(100) NULL,
 [OPERADOR_ALT] varchar(100) NULL,
+[FLG_ECF] bit NULL DEFAULT 0,
 CONSTRAINT [PK_ORCAMENTO] PRIMARY KEY ([ID_ORCAMENTO])
 )
 GO
@@ -6686,7 +6687,13 @@ CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Cliente]
 @Texto_Busca varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Cadastro Portaria] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the store's customers, or those whose column named in @Campo_BD holds @Texto_Busca
+SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+AND (@Campo_BD IS NULL
+OR (@Campo_BD = 'Código Cliente' AND [Código Cliente] = @Texto_Busca)
+OR (@Campo_BD = 'Telefone' AND [Telefone] = @Texto_Busca)
+OR (@Campo_BD = 'CPF' AND [CPF] = @Texto_Busca)
+OR (@Campo_BD = 'CNPJ' AND [CNPJ] = @Texto_Busca))
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Infos_Cartao]
 @Cartao decimal(18,4) = NULL
@@ -12295,7 +12302,7 @@ AS
 -- the store's quotes (newest first), or the one of a quote number or of a DAV number
 SELECT O.[ID_ORCAMENTO], O.[Código Loja], ISNULL(O.[Código Cliente], 0) AS [Código Cliente], ISNULL((SELECT MAX(C.[Nome Cliente]) FROM [Clientes] C WHERE C.[Código Cliente] = O.[Código Cliente] AND C.[Loja] = O.[Código Loja]), '') AS [Nome Cliente],
 ISNULL(O.[ESTADO_ORCAMENTO], 0) AS [ESTADO_ORCAMENTO], ISNULL(O.[SUBTOTAL], 0) AS [SUBTOTAL], ISNULL(O.[DESCONTO], 0) AS [DESCONTO], ISNULL(O.[TOTAL], 0) AS [TOTAL], ISNULL(O.[VALOR_ENTREGA], 0) AS [VALOR_ENTREGA],
-O.[DOCUMENTO_CLIENTE], O.[GuidVenda], O.[ID_DAV], O.[DTCADASTRO], O.[DTALTERACAO], O.[OPERADOR_CAD], O.[OPERADOR_ALT]
+O.[DOCUMENTO_CLIENTE], O.[GuidVenda], O.[ID_DAV], O.[DTCADASTRO], O.[DTALTERACAO], O.[OPERADOR_CAD], O.[OPERADOR_ALT], ISNULL(O.[FLG_ECF], 0) AS [FLG_ECF]
 FROM [ORCAMENTO] O
 WHERE O.[Código Loja] = @LOJA AND (@ID_ORCAMENTO IS NULL OR O.[ID_ORCAMENTO] = @ID_ORCAMENTO) AND (@ID_DAV IS NULL OR O.[ID_DAV] = @ID_DAV)
 ORDER BY O.[ID_ORCAMENTO] DESC
