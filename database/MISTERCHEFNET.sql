@@ -14187,8 +14187,13 @@ AS
 SELECT COUNT(*) AS [QTDEREG] FROM [Estoque] WHERE [Unidade] = @Unidade OR [Unidade Compra] = @Unidade
 GO
 CREATE PROCEDURE [Vendas_Calcula_Desconto]
+@Mesa decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+-- the discount, service-free flag, delivery fee and combo discount kept with the table's closed
+-- bill; a table with none answers zeros
+SELECT ISNULL(MAX([Valor Desconto]), 0) AS [Valor Desconto], CAST(ISNULL(MAX([Sem Serviço]), 0) AS bit) AS [Sem Serviço],
+ISNULL(MAX([Taxa Entrega]), 0) AS [TaxaEntrega], ISNULL(MAX([ValorDescontoCombo]), 0) AS [ValorDescontoCombo]
+FROM [Contas Fechadas] WHERE [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Vendas_Calcula_Subtotal]
 @MesaBalcao decimal(18,4) = NULL

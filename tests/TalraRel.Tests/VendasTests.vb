@@ -12,6 +12,7 @@ Public Class VendasTests
     Private Const Cliente As Integer = 99281
     Private Const Produto1 As Integer = 992801
     Private Const Produto2 As Integer = 992802
+    Private Const Mesa As Integer = 928
 
     Public Sub New()
         Tela.Retaguarda()
@@ -19,6 +20,8 @@ Public Class VendasTests
         Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Telefone], [Nome Cliente], [Endereço], [Numero], [Bairro], [Taxa Entrega]) VALUES (" & Cliente & ", 1, '1133992801', 'TESTE VENDAS', 'RUA TESTE', 10, 'TESTE BAIRRO', 0)")
         ' the delivery fee product (997) the quote and delivery screens need, where the store lacks it
         Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 997 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (997, 'TESTE TAXA', 1, 1, 'F', 'UN')")
+        ' and the service product (999) of the table and card screens
+        Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 999 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (999, 'TESTE SERVICO', 10, 1, 'F', 'UN')")
         For Each p In {Produto1, Produto2}
             Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
                               "VALUES (" & p & ", 'TESTE PRODUTO " & p & "', " & If(p = Produto1, "10", "2.5") & ", 1, 0, 'F', 1, 0, 100, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
@@ -35,8 +38,9 @@ Public Class VendasTests
         Ambiente.Consulta("DELETE FROM [ITEM_ORCAMENTO] WHERE [ID_ORCAMENTO] IN (SELECT [ID_ORCAMENTO] FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente & "); " &
                           "DELETE FROM [DAV_EMITIDOS] WHERE [ID_REFERENCIA] IN (SELECT [ID_ORCAMENTO] FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente & "); " &
                           "DELETE FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente & "; " &
+                          "DELETE FROM [Movimentação] WHERE [MESA] = " & Mesa & "; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
                           "DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cliente & "; " &
-                          "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR [Nome Produto] = 'TESTE TAXA'")
+                          "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR [Nome Produto] IN ('TESTE TAXA', 'TESTE SERVICO')")
     End Sub
 
     ' the prompt's Enter, as the operator presses it on the sale screen
@@ -111,6 +115,50 @@ Public Class VendasTests
         Assert.Contains("Quantidade inválida!", mensagens)
         Assert.Equal(0, itens)
         Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente).Rows.Count)
+    End Sub
+
+    ' J-054-49: a table opened with two items at the table screen (table number, code, quantity,
+    ' an empty Enter ends the order): the items are the table's in [Movimentação] and the screen
+    ' is back at the table prompt
+    <Fact>
+    Public Sub MesaAbertaComItens()
+        ' the sales selector's choice "Mesa"
+        ComCLS.FrmVenda = "Mesa"
+        ' the operator's session on this terminal, as his sign-in at the start leaves it
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Dim prompt As String = ""
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Cartao_Consumo)(Sub() FuncoesDados.FrmVendaCartao(Nothing, False),
+            Sub(t)
+                Dim digita = Sub(texto As String)
+                                 If texto IsNot Nothing Then CType(Membro(t, "txtInputDado"), Control).Text = texto
+                                 t.AnalisaEnter(False)
+                                 Application.DoEvents()
+                             End Sub
+                Try
+                    ' the screen is shown while its load still runs: wait for the table prompt
+                    Dim ate = Date.Now.AddSeconds(20)
+                    While CType(Membro(t, "lblOperacoes"), Control).Text <> "Mesa" AndAlso Date.Now < ate
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(50)
+                    End While
+                    digita(CStr(Mesa))
+                    digita(CStr(Produto1))
+                    digita(Nothing)         ' quantity 1
+                    digita(CStr(Produto2))
+                    digita(Nothing)
+                    digita(Nothing)         ' ends the order
+                    prompt = CType(Membro(t, "lblOperacoes"), Control).Text
+                Finally
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Dim itens = Ambiente.Consulta("SELECT [Código Produto], [Quantidade], [Preço] FROM [Movimentação] WHERE [MESA] = " & Mesa & " ORDER BY [Código Produto]")
+        Assert.True(itens.Rows.Count = 2, String.Join(" / ", mensagens))
+        Assert.Equal(CDbl(Produto1), CDbl(itens.Rows(0)("Código Produto")))
+        Assert.Equal(10D, CDec(itens.Rows(0)("Preço")))
+        Assert.Equal(2.5D, CDec(itens.Rows(1)("Preço")))
+        Assert.Equal("Mesa", prompt)
     End Sub
 
 End Class
