@@ -124,6 +124,9 @@ Public Class VendasTests
     Public Sub MesaAbertaComItens()
         ' the sales selector's choice "Mesa"
         ComCLS.FrmVenda = "Mesa"
+        ' a plain licence (no terminal server): the configuration gives the terminal its number
+        Licenca_TerminalServer = "0"
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
         ' the operator's session on this terminal, as his sign-in at the start leaves it
         Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
         Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
