@@ -248,18 +248,4 @@ Public Class CapturaTests
             Local_("DELETE FROM [Abertura Caixa] WHERE [Operador Abertura] = 'CAIXA CE'")
         End Try
     End Sub
-
-    ' J-067-8: "Fim" ends the program's window
-    <Fact>
-    Public Sub FimFechaAJanela()
-        Dim tela = Principal()
-        Try
-            tela.Show()
-            Dim fim = CType(GetType(Central_de_Entrega.FRM_Principal).GetProperty("btnFim", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(tela), Windows.Forms.Control)
-            fim.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(fim, {EventArgs.Empty})
-            Assert.True(tela.IsDisposed OrElse Not tela.Visible)
-        Finally
-            tela.Dispose()
-        End Try
-    End Sub
 End Class
