@@ -13,10 +13,11 @@ Public Class InicioTests
     Implements IDisposable
 
     ' the licence flag and the register as the tests found them
-    Private ReadOnly guardados As Object() = {Licenca_Office, Config.CaixaNumero, Config.TerminalNumero}
+    Private ReadOnly guardados As Object()
 
     Public Sub New()
         Ambiente.Prepara()
+        guardados = {Licenca_Office, Config.CaixaNumero, Config.TerminalNumero}
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

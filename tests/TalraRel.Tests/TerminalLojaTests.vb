@@ -10,13 +10,16 @@ Public Class TerminalLojaTests
 
     ' what the tests change, as they found it: the module's Licenca_ flags, the seat, the store and
     ' the [terminal server] rows
-    Private ReadOnly licencas As Dictionary(Of Reflection.FieldInfo, Object) = GetType(FuncoesDados).GetFields().Where(Function(f) f.Name.StartsWith("Licenca_")).ToDictionary(Function(f) f, Function(f) f.GetValue(Nothing))
-    Private ReadOnly guardados As Object() = {Config.msMODO_SISTEMA, Config.TemWEB, ped, Config.CaixaNumero, Config.TerminalNumero, Config.ConfigUsuarioCodigo, ConfigPcExpGUID,
-                                              ComCLS.TerminalOffLine, ComCLS.ConfigLojaPadrao, ComCLS.ConfigLoja, ComCLS.ConfigLojaPadraoTexto}
-    Private ReadOnly terminais As DataTable = Ambiente.Consulta("SELECT * FROM [terminal server]")
+    Private ReadOnly licencas As Dictionary(Of Reflection.FieldInfo, Object)
+    Private ReadOnly guardados As Object()
+    Private ReadOnly terminais As DataTable
 
     Public Sub New()
         Ambiente.Prepara()
+        licencas = GetType(FuncoesDados).GetFields().Where(Function(f) f.Name.StartsWith("Licenca_")).ToDictionary(Function(f) f, Function(f) f.GetValue(Nothing))
+        guardados = {Config.msMODO_SISTEMA, Config.TemWEB, ped, Config.CaixaNumero, Config.TerminalNumero, Config.ConfigUsuarioCodigo, ConfigPcExpGUID,
+                     ComCLS.TerminalOffLine, ComCLS.ConfigLojaPadrao, ComCLS.ConfigLoja, ComCLS.ConfigLojaPadraoTexto}
+        terminais = Ambiente.Consulta("SELECT * FROM [terminal server]")
         Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"}))
         Config.TemWEB = False
         ped = False
