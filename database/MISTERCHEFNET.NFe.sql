@@ -1,6 +1,16 @@
 -- The NF-e screen's (065) own procedures and the tables they write: the items, freight, returned
 -- note and referenced coupons of each note, by its GuidNFe; the store's current note number,
 -- series and regime (Lojas); the issuing settings (NFe) and certificate name (Lojas).
+CREATE TABLE [CSOSN] (
+[Codigo] varchar(10) NULL,
+[Descricao] varchar(255) NULL,
+[Grupo] varchar(100) NULL,
+[HabilitaDadosICMS] bit NULL DEFAULT 0,
+[ObrigatoriedadeAliquotaCredito] int NULL,
+[ObrigatoriedadeCreditoICMS] int NULL,
+[PadraoAliquotaCreditoLoja] bit NULL DEFAULT 0
+)
+GO
 CREATE TABLE [NFe Itens] (
 [Quantidade] decimal(18,4) NULL,
 [Acrescimo] decimal(18,4) NULL,
@@ -215,4 +225,8 @@ CREATE PROCEDURE [P_OBTER_CERTIFICADO_NFE]
 @CodigoLoja int = NULL
 AS
 SELECT [NOMECERTIFICADO] AS [NomeCertificado] FROM [Lojas] WHERE [Código Loja] = @CodigoLoja
+GO
+CREATE PROCEDURE [P_OBTER_CSOSN_VENDA]
+AS
+SELECT [Codigo], [Grupo], ISNULL([HabilitaDadosICMS], 0) AS [HabilitaDadosICMS], [ObrigatoriedadeAliquotaCredito], [ObrigatoriedadeCreditoICMS], ISNULL([PadraoAliquotaCreditoLoja], 0) AS [PadraoAliquotaCreditoLoja] FROM [CSOSN] ORDER BY [Codigo]
 GO

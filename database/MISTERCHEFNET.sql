@@ -638,7 +638,7 @@ CREATE TABLE [CFOP] (
 [Data Atualização] datetime NULL DEFAULT getdate(),
 [Operador] nvarchar(50) NULL,
 [CodigoCFOPInterestadual] varchar(50) NULL,
-[FinalidadeNFe] decimal(18,4) NULL,
+[FinalidadeNFe] decimal(18,4) NULL DEFAULT 1,
 [Código Loja] int NULL
 )
 GO
@@ -2285,14 +2285,14 @@ CREATE TABLE [CST] (
 [CSOSN_Entrada] bit NULL DEFAULT 0,
 [Data Atualização] datetime NULL,
 [Operador] varchar(100) NULL,
-[CalculoAutomatico] varchar(100) NULL,
-[Codigo] int NULL,
-[ComporBaseCalculoNota] decimal(18,4) NULL,
+[CalculoAutomatico] int NULL,
+[Codigo] varchar(10) NULL,
+[ComporBaseCalculoNota] bit NULL DEFAULT 0,
 [DigitoCST] varchar(100) NULL,
 [Grupo] varchar(100) NULL,
-[ObrigatoriedadeAliquota] bit NULL DEFAULT 0,
-[ObrigatoriedadeBaseCalculo] bit NULL DEFAULT 0,
-[ObrigatoriedadeReducaoBaseCalculo] bit NULL DEFAULT 0,
+[ObrigatoriedadeAliquota] int NULL,
+[ObrigatoriedadeBaseCalculo] int NULL,
+[ObrigatoriedadeReducaoBaseCalculo] int NULL,
 [OrdemTagXML] int NULL,
 [Origem] varchar(100) NULL
 )
@@ -2312,7 +2312,12 @@ GO
 CREATE TABLE [CST PIS] (
 [Loja] int NULL,
 [Código CST] varchar(10) NULL,
-[Nome CST] varchar(255) NULL
+[Nome CST] varchar(255) NULL,
+[CalculoAutomatico] int NULL,
+[TipoCalculoPadrao] int NULL,
+[ObrigatoriedadeInformacoesFiscais] int NULL,
+[BloquearTipoCalculo] bit NULL DEFAULT 0,
+[Grupo] int NULL
 )
 GO
 CREATE TABLE [CST PIS ENTRADA] (
@@ -12249,7 +12254,8 @@ INSERT INTO [ECF Log Local] ([Acrescimo Subtotal], [BCICMS], [Frete], [DESCONTO 
 GO
 CREATE PROCEDURE [P_OBTER_CST_VENDA]
 AS
-SELECT * FROM [CST]
+-- the NF-e's CSTs: rows with their code (origin and CST) and rules
+SELECT * FROM [CST] WHERE [Codigo] IS NOT NULL ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [p_Obter_Loja_Por_ID]
 @LOJA int = NULL
@@ -13147,7 +13153,7 @@ SELECT [Código CST], [Nome CST] FROM [CST PIS] WHERE (ISNULL(@Codigo, '') IN ('
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS_COFINS_NFE]
 AS
-SELECT * FROM [Produto]
+SELECT [Código CST], [Nome CST], [CalculoAutomatico], [TipoCalculoPadrao], [ObrigatoriedadeInformacoesFiscais], [BloquearTipoCalculo], [Grupo] FROM [CST PIS] ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_CST_PIS_ENTRADA]
 @Codigo varchar(20) = '0',

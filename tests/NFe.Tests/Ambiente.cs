@@ -84,7 +84,7 @@ namespace NFe.Tests
             var atendidas = new List<Form>();
             relogio.Tick += (s, e) =>
             {
-                if (!feito) { feito = true; form.BeginInvoke(new Action(() => { try { passos(); } finally { terminado = true; } })); return; }
+                if (!feito) { feito = true; form.BeginInvoke(new Action(() => { try { passos(); } catch (Exception ex) { textos.Add(ex.ToString()); } finally { terminado = true; } })); return; }
                 foreach (var caixa in Application.OpenForms.Cast<Form>().Where(f => f != form && !atendidas.Contains(f)).ToList())
                 {
                     // a screen the job opens (not a message box) is answered by the next of telas
@@ -92,7 +92,7 @@ namespace NFe.Tests
                     {
                         var tela = telas[atendidas.Count];
                         atendidas.Add(caixa);
-                        caixa.BeginInvoke(new Action(() => tela(caixa)));
+                        caixa.BeginInvoke(new Action(() => { try { tela(caixa); } catch (Exception ex) { textos.Add(ex.ToString()); } }));
                         continue;
                     }
                     textos.Add(string.Join(" ", caixa.Controls.Cast<Control>().Select(c => c.Text)) + string.Join("|", caixa.GetType().GetFields(System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Where(x => x.FieldType == typeof(string)).Select(x => (string)x.GetValue(caixa))));
