@@ -1954,7 +1954,6 @@ CREATE TABLE [Conta Corrente Assinada] (
 [Pre Pago] bit NULL DEFAULT 0,
 [GuidNfe] varchar(50) NULL,
 [Limite] varchar(100) NULL,
-[Nome Cliente] varchar(100) NULL,
 [Não aceitar Pendura] varchar(100) NULL,
 [Telefone] varchar(20) NULL,
 [Cartao] decimal(18,4) NULL,
