@@ -20,6 +20,8 @@ Public Class CapturaTests
 
     Public Sub New()
         Ambiente.Prepara()
+        ' the delivery fee product (997) a delivery table's sale needs, where the store lacks it
+        Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 997 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (997, 'TESTE TAXA', 1, 1, 'F', 'UN')")
         If servico Is Nothing Then
             servico = Global.Servico2.Servico.Iniciar("http://127.0.0.1:8732/misterchefnetwebservice/", "localhost", Central, "1", "4321")
             File.AppendAllLines(Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Misterchefnet.ini"), {"[Webservice]", "URL=http://127.0.0.1:8732/misterchefnetwebservice/Servico2.asmx"})
