@@ -580,7 +580,19 @@ CREATE TABLE [Cartoes Gerados] (
 [Código Cliente] int NULL,
 [Loja Cliente] decimal(18,4) NULL,
 [Limite] decimal(18,4) NULL,
-[Passou Portaria] bit NULL DEFAULT 0
+[Passou Portaria] bit NULL DEFAULT 0,
+[RG] varchar(20) NULL,
+[Nascimento] datetime NULL,
+[VIP] bit NULL DEFAULT 0,
+[Liberado] bit NULL DEFAULT 0,
+[Ativado] bit NULL DEFAULT 0,
+[DDD] varchar(20) NULL,
+[Telefone] varchar(20) NULL,
+[Atualizado] bit NULL DEFAULT 0,
+[Data Atualização] datetime NULL,
+[Operador] varchar(100) NULL,
+[Terminal] int NULL,
+[Maior18] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Cartões Ocorrencias] (
@@ -605,7 +617,12 @@ CREATE TABLE [Cartões Pagos] (
 [Periodo] varchar(100) NULL,
 [Período] varchar(100) NULL,
 [Nº Cupom] int NULL,
-[Nº Caixa] int NULL
+[Nº Caixa] int NULL,
+[Nome Cliente] varchar(100) NULL,
+[RG] varchar(20) NULL,
+[Data/Hora] datetime NULL,
+[Telefone] varchar(20) NULL,
+[GuidVenda] varchar(50) NULL
 )
 GO
 CREATE TABLE [Cartões Pagos Local] (
@@ -635,7 +652,8 @@ CREATE TABLE [cep] (
 [Operador] varchar(100) NULL,
 [Mapa] bit NULL DEFAULT 0,
 [IBGE UF] varchar(2) NULL,
-[IBGE Cidade] varchar(100) NULL
+[IBGE Cidade] varchar(100) NULL,
+[Contador] int IDENTITY(1,1) NOT NULL
 )
 GO
 CREATE TABLE [CFOP] (
@@ -6500,14 +6518,21 @@ CREATE PROCEDURE [Area_Loja_Filtra_Grade]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Area_Loja]
+-- @Pesquisa is the search combo's caption ("Nome Área", "Descrição Área"), @BuscaRapida a LIKE pattern
+IF @Pesquisa LIKE 'Descri%'
+SELECT * FROM [Area_Loja] WHERE [Desc_Area] LIKE @BuscaRapida ORDER BY [NOME_AREA]
+ELSE
+SELECT * FROM [Area_Loja] WHERE [NOME_AREA] LIKE @BuscaRapida ORDER BY [NOME_AREA]
 GO
 CREATE PROCEDURE [Area_Loja_Inserir]
 @NOME_AREA varchar(255) = NULL,
 @Desc varchar(255) = NULL,
 @Operador varchar(255) = NULL
 AS
-INSERT INTO [Area_Loja] ([NOME_AREA], [Operador]) VALUES (@NOME_AREA, @Operador)
+-- the screen shows and selects the area by [Codigo_Area]; [Codigo] (the key of select and delete) keeps the same number
+DECLARE @Codigo int
+SELECT @Codigo = ISNULL(MAX([Codigo_Area]), 0) + 1 FROM [Area_Loja]
+INSERT INTO [Area_Loja] ([Codigo_Area], [Codigo], [NOME_AREA], [Desc_Area], [Operador], [DT_ATUALIZACAO]) VALUES (@Codigo, @Codigo, @NOME_AREA, @Desc, @Operador, GETDATE())
 GO
 CREATE PROCEDURE [Area_Loja_Seleciona_Loja]
 AS
@@ -6528,7 +6553,7 @@ CREATE PROCEDURE [Area_Loja_Update]
 @Desc varchar(255) = NULL,
 @Operador varchar(255) = NULL
 AS
-UPDATE [Area_Loja] SET [NOME_AREA] = @NOME_AREA, [Operador] = @Operador WHERE [Codigo] = @Codigo
+UPDATE [Area_Loja] SET [NOME_AREA] = @NOME_AREA, [Desc_Area] = @Desc, [Operador] = @Operador, [DT_ATUALIZACAO] = GETDATE() WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Bairros_Carrega_Grade]
 @Loja int = 0
@@ -6600,11 +6625,14 @@ UPDATE [Bairros] SET [Bairro] = @Bairro, [Código Loja] = @CodigoLojaAtendente, 
 WHERE [Código Bairro] = @CodigoBairro
 GO
 CREATE PROCEDURE [BAIXA_ESTOQUE_COMODATO]
-@CodigoPedido varchar(255) = NULL,
+@CodigoPedido int = NULL,
 @Código_Loja int = NULL,
-@SeqItemPedido varchar(255) = NULL
+@SeqItemPedido int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+-- the returned loan (comodato) item leaves its store's stock once, then is flagged as lowered
+UPDATE [Estoque] SET [Quantidade Estoque] = ISNULL([Quantidade Estoque], 0) - (SELECT SUM(ISNULL(I.[Quantidade], 0)) FROM [pedido_item] I WHERE I.[ID_PEDIDO] = @CodigoPedido AND I.[ID_LOJA] = @Código_Loja AND I.[SEQ_ITEM_PEDIDO] = @SeqItemPedido AND ISNULL(I.[BAIXOU_ESTOQUE], 0) = 0)
+WHERE [Loja] = @Código_Loja AND [Código Produto] IN (SELECT I.[ID_PRODUTO] FROM [pedido_item] I WHERE I.[ID_PEDIDO] = @CodigoPedido AND I.[ID_LOJA] = @Código_Loja AND I.[SEQ_ITEM_PEDIDO] = @SeqItemPedido AND ISNULL(I.[BAIXOU_ESTOQUE], 0) = 0)
+UPDATE [pedido_item] SET [BAIXOU_ESTOQUE] = 1 WHERE [ID_PEDIDO] = @CodigoPedido AND [ID_LOJA] = @Código_Loja AND [SEQ_ITEM_PEDIDO] = @SeqItemPedido
 GO
 CREATE PROCEDURE [Baixa_Estoque_Seleciona_Produtos_Agrupados]
 AS
@@ -6621,26 +6649,34 @@ AS
 UPDATE [Produto Local] SET [Baixa de Estoque] = 1 WHERE [Código Produto] = @Comando AND ISNULL([Nº Terminal], 0) = ISNULL(@Terminal, 0) AND ISNULL([Local Impressão], '') = ISNULL(@Impressão, '')
 GO
 CREATE PROCEDURE [Balcao_Pendente_Carrega_Grade]
-@Then varchar(255) = NULL
 AS
-SELECT * FROM [Balcao Pendente]
+-- one row per pending counter sale: its coupon and the name it was left under
+SELECT DISTINCT [Nº Cupom Balcão], [Nome Balcão Pendente] FROM [Balcao Pendente] ORDER BY [Nº Cupom Balcão]
 GO
 CREATE PROCEDURE [Balcao_Pendente_Carrega_Grade_Produtos]
-@arz_Numero_Cupom decimal(18,4) = NULL
+@NumeroCupom int = NULL
 AS
-SELECT * FROM [Balcao Pendente]
+SELECT [Contador Inteiros], [Código Produto], [Nome Produto], [Quantidade], [Preço], ISNULL([Quantidade], 0) * ISNULL([Preço], 0) AS [Valor Total]
+FROM [Balcao Pendente] WHERE [Nº Cupom Balcão] = @NumeroCupom ORDER BY [Contador Inteiros]
 GO
 CREATE PROCEDURE [Balcao_Pendente_Filtra_Grade]
-@Tipo_Busca int = NULL,
-@Busca_Input varchar(255) = NULL,
-@TipoBusca bit = NULL
+@Pesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@PorNome bit = NULL
 AS
-SELECT * FROM [Balcao Pendente]
+-- @PorNome 1: @BuscaRapida is a LIKE pattern of the name; 0: the coupon number as typed
+-- unused: @Pesquisa (the search combo's caption; @PorNome says the same)
+IF @PorNome = 1
+SELECT DISTINCT [Nº Cupom Balcão], [Nome Balcão Pendente] FROM [Balcao Pendente] WHERE [Nome Balcão Pendente] LIKE @BuscaRapida ORDER BY [Nº Cupom Balcão]
+ELSE
+SELECT DISTINCT [Nº Cupom Balcão], [Nome Balcão Pendente] FROM [Balcao Pendente] WHERE CAST([Nº Cupom Balcão] AS varchar(20)) = @BuscaRapida ORDER BY [Nº Cupom Balcão]
 GO
 CREATE PROCEDURE [Balcao_Pendente_Seleciona_Produtos]
-@Cupom_Tela_Balcao decimal(18,4) = NULL
+@Cupom int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Balcao Pendente]
+-- unused: @Loja (the pending counter sales are the till's own, kept without a store)
+SELECT * FROM [Balcao Pendente] WHERE [Nº Cupom Balcão] = @Cupom ORDER BY [Contador Inteiros]
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Gerar_Cartao]
 @RG varchar(255) = NULL,
@@ -6656,9 +6692,9 @@ CREATE PROCEDURE [Cadastro_Portaria_Gerar_Cartao]
 @Cons_Mulher decimal(18,4) = NULL,
 @Liberado bit = NULL,
 @Telefone varchar(255) = NULL,
-@p14 bit = NULL,
+@Atualizado bit = NULL,
 @DDD varchar(255) = NULL,
-@p16 datetime = NULL,
+@DataAtualizacao datetime = NULL,
 @Operador varchar(255) = NULL,
 @Terminal_Numero int = NULL,
 @Consumacao1 decimal(18,4) = NULL,
@@ -6666,25 +6702,31 @@ CREATE PROCEDURE [Cadastro_Portaria_Gerar_Cartao]
 @Pre_Pago bit = NULL,
 @Maior18 bit = NULL
 AS
-SELECT * FROM [Cadastro Portaria] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente)
+-- the door registers the card it hands out; @Consumacao1 is the consumption of the card holder's sex
+INSERT INTO [Cartoes Gerados] ([RG], [Cartão], [Nome Cliente], [Nascimento], [Homem], [Limite], [Código Cliente], [VIP], [consumação], [Valor Consumação Homem], [Valor Consumação Mulher], [Liberado], [Telefone], [Atualizado], [DDD], [Data Atualização], [Operador], [Terminal], [Valor Consumação], [Loja Cliente], [Pre Pago], [Maior18], [Passou Portaria])
+VALUES (@RG, @Cartao, @Nome, @Nascimento, @Homem, @Limite, @Código_Cliente, @VIP, @Consumacao, @Cons_Homem, @Cons_Mulher, @Liberado, @Telefone, @Atualizado, @DDD, @DataAtualizacao, @Operador, @Terminal_Numero, @Consumacao1, @Lj_Cliente, @Pre_Pago, @Maior18, 1)
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Inserir_Cliente]
 @Nome varchar(255) = NULL,
 @Operador varchar(255) = NULL,
 @DDD varchar(255) = NULL,
 @Telefone varchar(255) = NULL,
-@Formata_Texto_Dados_Minusculo varchar(255) = NULL,
+@Email varchar(255) = NULL,
 @RG varchar(255) = NULL,
 @Data_Nascimento datetime = NULL,
 @Mala_Direta bit = NULL,
 @Homem bit = NULL,
 @Loja int = NULL,
-@p11 datetime = NULL,
-@p12 decimal(18,4) = NULL,
-@Gid int = NULL,
-@p14 bit = NULL
+@UltimaVisita datetime = NULL,
+@Visitas decimal(18,4) = NULL,
+@Gid varchar(50) = NULL,
+@Deletado bit = NULL
 AS
-INSERT INTO [Cadastro Portaria] ([Nome], [Operador], [DDD], [Telefone], [Formata Texto Dados Minusculo], [RG], [Data Nascimento], [Mala Direta], [Homem], [Loja], [Gid]) VALUES (@Nome, @Operador, @DDD, @Telefone, @Formata_Texto_Dados_Minusculo, @RG, @Data_Nascimento, @Mala_Direta, @Homem, @Loja, @Gid)
+-- the customer the door registers; Clientes_Seleciona_Registro_GUID finds it again by @Gid
+DECLARE @Codigo int
+SELECT @Codigo = ISNULL(MAX([Código Cliente]), 0) + 1 FROM [Clientes] WHERE [Loja] = @Loja
+INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Operador], [DDD], [Telefone], [Email], [RG], [Data Nascimento], [Mala Direta], [Homem], [Loja], [Última Visita], [Visitas], [GUID], [Deletado], [Data Atualização])
+VALUES (@Codigo, @Nome, @Operador, @DDD, @Telefone, @Email, @RG, @Data_Nascimento, @Mala_Direta, @Homem, @Loja, @UltimaVisita, @Visitas, @Gid, @Deletado, GETDATE())
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Cliente]
 @Campo_BD varchar(255) = NULL,
@@ -6716,32 +6758,34 @@ CREATE PROCEDURE [Cadastro_Portaria_Update_Cartao_Gerado]
 @Ativado bit = NULL,
 @DDD varchar(255) = NULL,
 @Telefone varchar(255) = NULL,
-@p11 bit = NULL,
-@p12 datetime = NULL,
+@Atualizado bit = NULL,
+@DataAtualizacao datetime = NULL,
 @Operador varchar(255) = NULL,
 @Terminal_Numero int = NULL,
 @Consumacao1 decimal(18,4) = NULL,
 @Lj_Cliente decimal(18,4) = NULL,
 @Maior18 bit = NULL
 AS
-UPDATE [Cadastro Portaria] SET [Cartao] = @Cartao, [RG] = @RG, [Nome] = @Nome, [Nascimento] = @Nascimento, [Homem] = @Homem, [VIP] = @VIP, [Ativado] = @Ativado, [DDD] = @DDD, [Telefone] = @Telefone, [Operador] = @Operador, [Terminal Numero] = @Terminal_Numero, [Consumacao1] = @Consumacao1, [Lj Cliente] = @Lj_Cliente, [Maior18] = @Maior18 WHERE [Código Cliente] = @Código_Cliente
+UPDATE [Cartoes Gerados] SET [RG] = @RG, [Nome Cliente] = @Nome, [Nascimento] = @Nascimento, [Homem] = @Homem, [Código Cliente] = @Código_Cliente, [VIP] = @VIP, [Ativado] = @Ativado, [DDD] = @DDD, [Telefone] = @Telefone, [Atualizado] = @Atualizado, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Terminal] = @Terminal_Numero, [Valor Consumação] = @Consumacao1, [Loja Cliente] = @Lj_Cliente, [Maior18] = @Maior18
+WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Update_Cliente]
 @Nome varchar(255) = NULL,
-@p2 datetime = NULL,
+@DataAtualizacao datetime = NULL,
 @Operador varchar(255) = NULL,
 @DDD varchar(255) = NULL,
 @Telefone varchar(255) = NULL,
-@Formata_Texto_Dados_Minusculo varchar(255) = NULL,
+@Email varchar(255) = NULL,
 @RG varchar(255) = NULL,
 @Data_Nascimento datetime = NULL,
-@p9 datetime = NULL,
-@p10 decimal(18,4) = NULL,
-@Codigo float = NULL,
+@UltimaVisita datetime = NULL,
+@Visitas decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL,
 @Novo bit = NULL
 AS
-UPDATE [Cadastro Portaria] SET [Nome] = @Nome, [Operador] = @Operador, [DDD] = @DDD, [Telefone] = @Telefone, [Formata Texto Dados Minusculo] = @Formata_Texto_Dados_Minusculo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Novo] = @Novo WHERE [Codigo] = @Codigo AND [Loja] = @Loja
+UPDATE [Clientes] SET [Nome Cliente] = @Nome, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [DDD] = @DDD, [Telefone] = @Telefone, [Email] = @Email, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Última Visita] = @UltimaVisita, [Visitas] = @Visitas, [Novo] = @Novo
+WHERE [Código Cliente] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Verifica_Fidelidade]
 AS
@@ -6762,15 +6806,24 @@ DELETE FROM [Cadastro Ruas] WHERE [Contador] = @Contador
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Filtra_Grade_Numero]
 @Pesquisa varchar(255) = NULL,
-@Busca_Rapida varchar(255) = NULL
+@Busca_Rapida decimal(18,4) = NULL
 AS
-SELECT * FROM [Cadastro Ruas]
+-- the only numeric criterion of the street register's search is the delivery fee
+-- unused: @Pesquisa (always "Taxa de Entrega")
+SELECT * FROM [Cadastro Ruas] WHERE [Taxa de Entrega] = @Busca_Rapida ORDER BY [NOME_RUA]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
 @Busca_Rapida varchar(255) = NULL
 AS
+-- @Pesquisa is the search combo's caption (CEP, Bairro, Observação, Rua, Tipo), @Busca_Rapida a LIKE pattern
 SELECT * FROM [Cadastro Ruas]
+WHERE (@Pesquisa = 'CEP' AND [CEP] LIKE @Busca_Rapida)
+OR (@Pesquisa = 'Bairro' AND [BAIRRO] LIKE @Busca_Rapida)
+OR (@Pesquisa LIKE 'Observa%' AND [Observação] LIKE @Busca_Rapida)
+OR (@Pesquisa = 'Rua' AND [NOME_RUA] LIKE @Busca_Rapida)
+OR (@Pesquisa = 'Tipo' AND [TIPO] LIKE @Busca_Rapida)
+ORDER BY [NOME_RUA]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Inserir_Registro]
 @Bairro varchar(100) = NULL,
@@ -6897,31 +6950,33 @@ DELETE FROM [Cartões Pagos] WHERE [Cartão] = @Cartão AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Pagos_Inserir]
 @Cartão decimal(18,4) = NULL,
-@Caixa decimal(18,4) = NULL,
-@Cupom decimal(18,4) = NULL,
+@Caixa int = NULL,
+@Cupom int = NULL,
 @NomeCliente varchar(255) = NULL,
 @RG varchar(255) = NULL,
 @DataHora datetime = NULL,
-@Homem2 bit = NULL,
 @Homem bit = NULL,
+@Consumacao bit = NULL,
 @Valor_Consumação decimal(18,4) = NULL,
 @Data_Caixa datetime = NULL,
 @Loja int = NULL,
 @Telefone varchar(255) = NULL,
 @Período varchar(255) = NULL,
-@guidVendaGravar varchar(255) = NULL
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [Cartões Pagos] ([Cartão], [Homem], [Valor Consumação], [Data Caixa], [Loja], [Período]) VALUES (@Cartão, @Homem, @Valor_Consumação, @Data_Caixa, @Loja, @Período)
+-- @Homem is the card holder's sex, @Consumacao whether the card charges a consumption
+INSERT INTO [Cartões Pagos] ([Cartão], [Nº Caixa], [Nº Cupom], [Nome Cliente], [RG], [Data/Hora], [Homem], [Consumação], [Valor Consumação], [Data Caixa], [Loja], [Telefone], [Período], [GuidVenda])
+VALUES (@Cartão, @Caixa, @Cupom, @NomeCliente, @RG, @DataHora, @Homem, @Consumacao, @Valor_Consumação, @Data_Caixa, @Loja, @Telefone, @Período, @GuidVenda)
 GO
 CREATE PROCEDURE [CEP_Busca_Index]
-@Contador varchar(255) = NULL
+@Contador int = NULL
 AS
-SELECT * FROM [cep]
+SELECT * FROM [cep] WHERE [Contador] = @Contador
 GO
 CREATE PROCEDURE [CEPBusca]
-@nomeProc varchar(255) = NULL
+@CEP varchar(20) = NULL
 AS
-SELECT * FROM [cep]
+SELECT * FROM [cep] WHERE [cep] = @CEP
 GO
 CREATE PROCEDURE [CFOP_Carrega_Grade]
 AS
@@ -6936,16 +6991,20 @@ CREATE PROCEDURE [CFOP_Filtra_Grade]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [CFOP]
+-- @Pesquisa is the search combo's caption: "Código CFOP" (the code as typed) or "Nome CFOP" (a LIKE pattern)
+IF @Pesquisa LIKE 'Nome%'
+SELECT * FROM [CFOP] WHERE [Nome CFOP] LIKE @BuscaRapida ORDER BY [Código CFOP]
+ELSE
+SELECT * FROM [CFOP] WHERE [Código CFOP] = @BuscaRapida ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [CFOP_Inserir_Registro]
 @Código_CFOP varchar(255) = NULL,
 @Nome_CFOP varchar(255) = NULL,
-@p3 varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
 @Operador varchar(255) = NULL,
 @FinalidadeNFe decimal(18,4) = NULL
 AS
-INSERT INTO [CFOP] ([Código CFOP], [Nome CFOP], [Operador], [FinalidadeNFe]) VALUES (@Código_CFOP, @Nome_CFOP, @Operador, @FinalidadeNFe)
+INSERT INTO [CFOP] ([Código CFOP], [Nome CFOP], [Data Atualização], [Operador], [FinalidadeNFe]) VALUES (@Código_CFOP, @Nome_CFOP, @DataAtualizacao, @Operador, @FinalidadeNFe)
 GO
 CREATE PROCEDURE [CFOP_Seleciona_Registro]
 @Código_CFOP varchar(255) = NULL
@@ -6955,34 +7014,39 @@ GO
 CREATE PROCEDURE [CFOP_Update_Registro]
 @Código_CFOP varchar(255) = NULL,
 @Nome_CFOP varchar(255) = NULL,
-@p3 varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
 @Operador varchar(255) = NULL,
 @FinalidadeNFe decimal(18,4) = NULL
 AS
-UPDATE [CFOP] SET [Nome CFOP] = @Nome_CFOP, [Operador] = @Operador, [FinalidadeNFe] = @FinalidadeNFe WHERE [Código CFOP] = @Código_CFOP
+UPDATE [CFOP] SET [Nome CFOP] = @Nome_CFOP, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [FinalidadeNFe] = @FinalidadeNFe WHERE [Código CFOP] = @Código_CFOP
 GO
 CREATE PROCEDURE [CFOPInterestadual_Carrega_Grade]
 AS
 SELECT * FROM [CFOP]
 GO
 CREATE PROCEDURE [CFOPInterestadual_Filtra_Grade]
-@p1 decimal(18,4) = NULL,
+@PorNome int = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [CFOP]
+-- @PorNome 0: the state CFOP's code as typed; 1: a LIKE pattern of its name
+SELECT C.[Código CFOP], C.[Nome CFOP], C.[CodigoCFOPInterestadual], I.[Nome CFOP] AS [NomeCFOPInterestadual]
+FROM [CFOP] C LEFT JOIN [CFOP] I ON I.[Código CFOP] = C.[CodigoCFOPInterestadual]
+WHERE (@PorNome = 0 AND C.[Código CFOP] = @BuscaRapida) OR (@PorNome = 1 AND C.[Nome CFOP] LIKE @BuscaRapida)
+ORDER BY C.[Código CFOP]
 GO
 CREATE PROCEDURE [Clientes_Bloqueia_Pendura]
-@Cliente varchar(255) = NULL,
-@p2 bit = NULL,
-@Loja int = NULL,
-@Loja2 decimal(18,4) = NULL
+@Cliente int = NULL,
+@Bloqueado bit = NULL,
+@Loja int = NULL
 AS
-UPDATE [Clientes] SET [Cliente] = @Cliente WHERE [Loja] = @Loja
+-- @Bloqueado 0 lifts the customer's block on signed (pendura) accounts
+UPDATE [Clientes] SET [Não aceitar Pendura] = @Bloqueado WHERE [Código Cliente] = @Cliente AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Clientes_Carrega_Bairro]
-@p1 decimal(18,4) = NULL
+@Loja int = 0
 AS
-SELECT * FROM [Clientes]
+-- @Loja 0: the neighbourhoods of every store
+SELECT DISTINCT [Bairro] FROM [Bairros] WHERE [Bairro] IS NOT NULL AND (ISNULL(@Loja, 0) = 0 OR [Código Loja] = @Loja) ORDER BY [Bairro]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Grade]
 @LojaPesquisa int = 0,
@@ -7016,7 +7080,8 @@ CREATE PROCEDURE [Clientes_Delete_Registro]
 @DataDel datetime = NULL,
 @Operador varchar(255) = NULL
 AS
-DELETE FROM [Clientes] WHERE [Codigo] = @Codigo AND [Loja] = @Loja AND [Deletado] = @Deletado AND [Operador] = @Operador
+-- the customer is kept, flagged as deleted, with when and by whom
+UPDATE [Clientes] SET [Deletado] = @Deletado, [Data Delete] = @DataDel, [Operador Delete] = @Operador WHERE [Código Cliente] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Clientes_Destinatario_Carrega_Grade]
 @criterio_1 int = NULL,
@@ -7038,10 +7103,12 @@ OR (@criterio_1 = 4 AND CAST([Código Cliente] AS varchar(20)) = @BuscaRapida_2)
 ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Endereco_Consulta]
-@Código_Cliente int = NULL,
-@CodigoCliente decimal(18,4) = NULL
+@LojaCliente int = NULL,
+@CodigoCliente int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente)
+-- the delivery address of the customer, in the columns the address list shows
+SELECT [Código] AS [Id], [CEP], [Endereço] AS [Endereco], [Numero], [Complemento], [Estado] AS [UF], [Bairro], [Cidade], [IBGE_Municipio] AS [IbgeMunicipio], [IBGE UF] AS [IbgeUF]
+FROM [Clientes] WHERE [Código Cliente] = @CodigoCliente AND [Loja] = @LojaCliente
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Codigo]
 @Pesquisa varchar(100) = NULL,
@@ -7270,7 +7337,7 @@ CREATE PROCEDURE [Clientes_Seleciona_Registro_GUID]
 @Gid varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Clientes] WHERE [GUID] = @Gid AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Clientes_Update_Registro]
 @Nome_Cliente varchar(255) = NULL,
