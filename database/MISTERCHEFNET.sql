@@ -683,8 +683,8 @@ CREATE TABLE [Clientes] (
 [Nº Cartão] varchar(100) NULL,
 [Código Segurança Cartão] varchar(100) NULL,
 [Validade Cartão] varchar(100) NULL,
-[Tipo Midia] int NULL,
-[Tipo Moradia] int NULL,
+[Tipo Midia] varchar(100) NULL,
+[Tipo Moradia] varchar(100) NULL,
 [Contador CEP] int NULL,
 [Data Atualização] datetime NULL,
 [Homem] bit NULL DEFAULT 0,
@@ -700,7 +700,7 @@ CREATE TABLE [Clientes] (
 [Cliente] varchar(100) NULL,
 [Novo] bit NULL DEFAULT 0,
 [Pontos] varchar(100) NULL,
-[Tipo] int NULL,
+[Tipo] varchar(100) NULL,
 [Código Externo] int NULL,
 [Caixa] int NULL,
 [C] varchar(100) NULL,
@@ -4427,7 +4427,10 @@ CREATE TABLE [Movimentação Cofre] (
 [Código Loja] int NULL,
 [Finalizado] bit NULL DEFAULT 0,
 [Histórico] varchar(255) NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Data Caixa] datetime NULL,
+[Data Operação] datetime NULL,
+[Operador] varchar(100) NULL
 )
 GO
 CREATE TABLE [NFCeNaoProcessada] (
@@ -7243,77 +7246,54 @@ AS
 INSERT INTO [Clientes] ([Nome Cliente], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDD], [Telefone], [Fax], [Email], [RG], [CPF], [Cartão de Crédito], [Nº Cartão], [Cheque Sem Fundo], [Data Nascimento], [Tipo], [Mala Direta], [Observação], [Fidelidade], [Homem], [Não aceitar Pendura], [Taxa Entrega], [www], [Desconto], [Limite], [Loja], [CGC], [Inscricao_Estadual], [GUID], [CodigoExterno], [Observacao Bloqueia], [Deletado], [Cliente Especial], [Texto Sugestão], [Código Segurança Cartão], [Validade Cartão], [Tipo Midia], [Tipo Moradia], [Contador CEP], [Atualizado], [Novo], [CNPJ Empresa], [Nome Empresa], [Código Setor Empresa], [Nome Setor Empresa], [Código Tipo Funcionário], [Nome Tipo Funcionário], [Codigo], [Numero Cracha], [IBGE_Municipio], [IBGE UF], [Numero], [Complemento], [Codigo_Regiao], [Contato_Comercial], [DDD_Celular], [DDD_FAX], [DDD_Comercial], [Telefone_comercial], [Email_Alternativo], [Tipo_Pessoa], [Telefone_Celular], [FidelidadeWeb], [SolicitarCPFNota], [CpfNoCupomFiscalFidelidade], [NomeTimeFutebol]) VALUES (@Nome_Cliente_1, @Operador_2, @Endereco_3, @Bairro_4, @Cidade_5, @Estado_6, @CEP_7, @DDD_8, @Telefone_9, @Fax_10, @Email_11, @RG_12, @CPF_13, @Cartao_Credito_14, @Nº_Cartao_15, @Cheque_Sem_Fundo_16, @Data_Nascimento_17, @Tipo_18, @Mala_Direta_19, @Observacao_20, @Fidelidade_21, @Homem_22, @Nao_Aceitar_Pendura_23, @Taxa_Entraga_24, @www_25, @Desconto_26, @Limite_27, @Loja_28, @CGC_29, @Inscricao_Estadual_30, @GUID_31, @Codigo_Externo_32, @Observacao_Bloqueia_33, @Deletado_34, @ClienteEspecial_35, @TextoSugestao_36, @Codigo_Seguranca_Cartao_37, @Validade_Cartao_38, @Tipo_Midia_39, @Tipo_Moradia_40, @Contador_CEP_41, @Atualizado_42, @Novo_43, @CNPJ_Empresa_44, @Nome_Empresa_45, @Código_Setor_Empresa_46, @Nome_Setor_Empresa_47, @Código_Tipo_Funcionário_48, @Nome_Tipo_Funcionário_49, @Codigo_0, @Numero_Cracha_50, @IBGE_Municipio_51, @IBGE_UF_52, @Numero_53, @Complemento_54, @CodigoRegiao_55, @ContatoComercial_56, @DDDCelular_57, @DDDFax_58, @DDDComercial_59, @TelefoneComercial_60, @Emailalternativo_61, @TipoPessoa_62, @TelefoneCelular_63, @FidelidadeWeb_64, @SolicitarCPFNota_65, @CpfNoCupomFiscalFidelidade_66, @NomeTimeFutebol_67)
 GO
 CREATE PROCEDURE [Clientes_Inserir_Registro_Ferramentas]
-@drSQL2Col varchar(255) = NULL,
-@drSQL2Col2 varchar(255) = NULL,
-@C_Texto varchar(255) = NULL,
-@FERRAMENTAS varchar(255) = NULL,
-@drSQL2Col3 varchar(255) = NULL,
-@drSQL2Col4 varchar(255) = NULL,
-@drSQL2Col5 varchar(255) = NULL,
-@drSQL2Col6 varchar(255) = NULL,
-@C_Texto2 varchar(255) = NULL,
-@C_Texto3 varchar(255) = NULL,
-@Retorno1 varchar(255) = NULL,
-@C_Texto4 varchar(255) = NULL,
-@C_Texto5 varchar(255) = NULL,
-@drSQL2Col7 varchar(255) = NULL,
-@C_Texto6 varchar(255) = NULL,
-@drSQL2Col8 varchar(255) = NULL,
-@C_Texto7 varchar(255) = NULL,
-@drSQL2Col9 varchar(255) = NULL,
-@C_Texto8 varchar(255) = NULL,
-@C_Texto9 varchar(255) = NULL,
-@drSQL2Col10 varchar(255) = NULL,
-@C_Texto10 varchar(255) = NULL,
-@drSQL2Col11 varchar(255) = NULL,
-@C_Texto11 varchar(255) = NULL,
-@drSQL2Col12 varchar(255) = NULL,
-@C_Texto12 varchar(255) = NULL,
-@C_Texto13 varchar(255) = NULL,
-@C_Texto14 varchar(255) = NULL,
-@C_Texto15 varchar(255) = NULL,
-@C_Texto16 varchar(255) = NULL,
-@p31 bit = NULL,
-@p32 varchar(255) = NULL,
-@Retorno12 varchar(255) = NULL,
-@p34 bit = NULL,
-@drSQL2Col13 varchar(255) = NULL,
-@drSQL2Col14 varchar(255) = NULL,
-@drSQL2Col15 varchar(255) = NULL,
-@C_Texto17 varchar(255) = NULL,
-@p39 bit = NULL,
-@p40 bit = NULL,
-@p41 bit = NULL,
-@p42 bit = NULL,
-@p43 bit = NULL,
-@Retorno13 decimal(18,4) = NULL,
-@p45 varchar(255) = NULL,
-@p46 decimal(18,4) = NULL,
-@C_Texto18 varchar(255) = NULL,
-@p48 decimal(18,4) = NULL,
-@p49 decimal(18,4) = NULL,
-@drSQL2Col16 varchar(255) = NULL,
+@Codigo int = NULL,
+@Nome_Cliente varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(255) = NULL,
+@Cidade varchar(255) = NULL,
+@Estado varchar(255) = NULL,
+@CEP varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@Fax varchar(255) = NULL,
+@Email varchar(255) = NULL,
+@RG varchar(255) = NULL,
+@CPF varchar(255) = NULL,
+@Cartao_Credito varchar(255) = NULL,
+@Nº_Cartao varchar(255) = NULL,
+@Cheque_Sem_Fundo bit = NULL,
+@Data_Nascimento datetime = NULL,
+@Tipo varchar(255) = NULL,
+@Mala_Direta bit = NULL,
+@Observacao varchar(255) = NULL,
+@Fidelidade bit = NULL,
+@Homem bit = NULL,
+@Nao_Aceitar_Pendura bit = NULL,
+@Taxa_Entrega decimal(18,4) = NULL,
+@www varchar(255) = NULL,
+@Desconto decimal(18,4) = NULL,
+@Limite decimal(18,4) = NULL,
 @Loja int = NULL,
-@drSQL2Col17 varchar(255) = NULL,
-@C_Texto19 varchar(255) = NULL,
-@drSQL2Col18 varchar(255) = NULL,
-@C_Texto20 varchar(255) = NULL,
-@NewGuid varchar(255) = NULL,
-@drSQL2Col19 varchar(255) = NULL,
-@C_Texto21 varchar(255) = NULL,
-@C_Texto22 varchar(255) = NULL,
-@p60 bit = NULL,
-@drSQL2Col20 varchar(255) = NULL,
+@CGC varchar(255) = NULL,
+@Inscricao_Estadual varchar(255) = NULL,
+@GUID varchar(50) = NULL,
+@Codigo_Externo int = NULL,
+@Observacao_Bloqueia varchar(255) = NULL,
+@Deletado bit = NULL,
 @Data_Atualização datetime = NULL
 AS
-INSERT INTO [Clientes] ([Loja], [Data Atualização]) VALUES (@Loja, @Data_Atualização)
+-- a customer imported by the tools program (from another system's register), in the order of Clientes_Inserir_Registro after its code
+INSERT INTO [Clientes] ([Código Cliente], [Codigo], [Nome Cliente], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDD], [Telefone], [Fax], [Email], [RG], [CPF], [Cartão de Crédito], [Nº Cartão], [Cheque Sem Fundo], [Data Nascimento], [Tipo], [Mala Direta], [Observação], [Fidelidade], [Homem], [Não aceitar Pendura], [Taxa Entrega], [www], [Desconto], [Limite], [Loja], [CGC], [Inscricao_Estadual], [GUID], [CodigoExterno], [Observacao Bloqueia], [Deletado], [Data Atualização])
+VALUES (@Codigo, @Codigo, @Nome_Cliente, @Operador, @Endereco, @Bairro, @Cidade, @Estado, @CEP, @DDD, @Telefone, @Fax, @Email, @RG, @CPF, @Cartao_Credito, @Nº_Cartao, @Cheque_Sem_Fundo, @Data_Nascimento, @Tipo, @Mala_Direta, @Observacao, @Fidelidade, @Homem, @Nao_Aceitar_Pendura, @Taxa_Entrega, @www, @Desconto, @Limite, @Loja, @CGC, @Inscricao_Estadual, @GUID, @Codigo_Externo, @Observacao_Bloqueia, @Deletado, @Data_Atualização)
 GO
 CREATE PROCEDURE [Clientes_Liquida_Ponto]
-@Cliente varchar(255) = NULL,
-@LjCliente decimal(18,4) = NULL,
-@VariavelInputPadrao decimal(18,4) = NULL
+@Cliente int = NULL,
+@LjCliente int = NULL,
+@Pontos decimal(18,4) = NULL
 AS
-SELECT * FROM [Clientes]
+-- the customer redeems @Pontos of its loyalty points
+UPDATE [Clientes] SET [Pontos] = CAST(ISNULL([Pontos], '0') AS decimal(18,4)) - @Pontos WHERE [Código Cliente] = @Cliente AND [Loja] = @LjCliente
 GO
 CREATE PROCEDURE [Clientes_Procura_NLojas]
 AS
@@ -7356,14 +7336,14 @@ CREATE PROCEDURE [Clientes_Update_Registro]
 @CPF varchar(255) = NULL,
 @Cartão_de_Crédito varchar(255) = NULL,
 @NumeroCartaoCredito varchar(255) = NULL,
-@Cheque_Sem_Fundo varchar(255) = NULL,
+@Cheque_Sem_Fundo bit = NULL,
 @Data_Nascimento datetime = NULL,
-@TipoCliente int = NULL,
-@Mala_Direta varchar(255) = NULL,
+@TipoCliente varchar(255) = NULL,
+@Mala_Direta bit = NULL,
 @Observação varchar(255) = NULL,
-@Fidelidade varchar(255) = NULL,
+@Fidelidade bit = NULL,
 @Homem bit = NULL,
-@Não_aceitar_Pendura varchar(255) = NULL,
+@Não_aceitar_Pendura bit = NULL,
 @Taxa_Entrega decimal(18,4) = NULL,
 @www varchar(255) = NULL,
 @Desconto decimal(18,4) = NULL,
@@ -7374,14 +7354,14 @@ CREATE PROCEDURE [Clientes_Update_Registro]
 @Código_Cliente int = NULL,
 @Loja int = NULL,
 @Observação_Bloqueio varchar(255) = NULL,
-@Cliente_Especial varchar(255) = NULL,
+@Cliente_Especial bit = NULL,
 @TextoClienteEspecial varchar(255) = NULL,
 @Código_Segurança_Cartão varchar(255) = NULL,
 @Validade_Cartão varchar(255) = NULL,
-@Tipo_Midia int = NULL,
-@Tipo_Moradia int = NULL,
+@Tipo_Midia varchar(100) = NULL,
+@Tipo_Moradia varchar(100) = NULL,
 @Contador_CEP int = NULL,
-@Config_Vendas_Checar_Importacao_Clientes bit = NULL,
+@Novo bit = NULL,
 @CNPJ_Empresa varchar(255) = NULL,
 @Nome_Empresa varchar(255) = NULL,
 @Código_Setor_Empresa int = NULL,
@@ -7389,12 +7369,27 @@ CREATE PROCEDURE [Clientes_Update_Registro]
 @Código_Tipo_Funcionário int = NULL,
 @Nome_Tipo_Funcionário varchar(255) = NULL,
 @Numero_Cracha int = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL,
-@Numerico varchar(255) = NULL,
-@Complemento varchar(255) = NULL
+@IBGE_Municipio decimal(18,4) = NULL,
+@IBGE_UF varchar(2) = NULL,
+@Numero int = NULL,
+@Complemento varchar(255) = NULL,
+@DDD_Celular varchar(20) = NULL,
+@Telefone_Celular varchar(20) = NULL,
+@DDD_Comercial varchar(20) = NULL,
+@Telefone_Comercial varchar(20) = NULL,
+@Email_Alternativo varchar(255) = NULL,
+@Codigo_Regiao int = NULL,
+@Contato_Comercial varchar(100) = NULL,
+@DDD_FAX varchar(20) = NULL,
+@Tipo_Pessoa int = NULL,
+@FidelidadeWeb bit = NULL,
+@SolicitarCPFNota int = NULL,
+@CpfNoCupomFiscalFidelidade bit = NULL,
+@NomeTimeFutebol varchar(100) = NULL
 AS
-UPDATE [Clientes] SET [Nome Cliente] = @Nome_Cliente, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [RG] = @RG, [CPF] = @CPF, [Cartão de Crédito] = @Cartão_de_Crédito, [Cheque Sem Fundo] = @Cheque_Sem_Fundo, [Data Nascimento] = @Data_Nascimento, [TipoCliente] = @TipoCliente, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [Fidelidade] = @Fidelidade, [Homem] = @Homem, [Não aceitar Pendura] = @Não_aceitar_Pendura, [Taxa Entrega] = @Taxa_Entrega, [www] = @www, [Desconto] = @Desconto, [CNPJ] = @CNPJ, [Observação Bloqueio] = @Observação_Bloqueio, [Cliente Especial] = @Cliente_Especial, [Validade Cartão] = @Validade_Cartão, [Tipo Midia] = @Tipo_Midia, [Tipo Moradia] = @Tipo_Moradia, [CNPJ Empresa] = @CNPJ_Empresa, [Nome Empresa] = @Nome_Empresa, [Nome Setor Empresa] = @Nome_Setor_Empresa, [Nome Tipo Funcionário] = @Nome_Tipo_Funcionário, [Complemento] = @Complemento WHERE [CodigoExterno] = @CodigoExterno AND [Código Cliente] = @Código_Cliente AND [Loja] = @Loja AND [Código Segurança Cartão] = @Código_Segurança_Cartão AND [Contador CEP] = @Contador_CEP AND [Código Setor Empresa] = @Código_Setor_Empresa AND [Código Tipo Funcionário] = @Código_Tipo_Funcionário AND [Numero Cracha] = @Numero_Cracha
+-- the customer register's save, in the columns its screen reads back; @Novo (Config_Vendas_Checar_Importacao_Clientes) marks the customer for the next import check
+UPDATE [Clientes] SET [Nome Cliente] = @Nome_Cliente, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [e-mail] = @Email, [Email] = @Email, [RG] = @RG, [CPF] = @CPF, [Cartão de Crédito] = @Cartão_de_Crédito, [Nº Cartão] = @NumeroCartaoCredito, [Cheque Sem Fundo] = @Cheque_Sem_Fundo, [Data Nascimento] = @Data_Nascimento, [Tipo] = @TipoCliente, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [Fidelidade] = @Fidelidade, [Homem] = @Homem, [Não aceitar Pendura] = @Não_aceitar_Pendura, [Taxa Entrega] = @Taxa_Entrega, [www] = @www, [Desconto] = @Desconto, [Limite] = @LimitePendura, [CGC] = @CNPJ, [Inscrição Estadual] = @IE, [Código Externo] = @CodigoExterno, [Observação Bloqueio] = @Observação_Bloqueio, [Cliente Especial] = @Cliente_Especial, [Texto Sugestão] = @TextoClienteEspecial, [Código Segurança Cartão] = @Código_Segurança_Cartão, [Validade Cartão] = @Validade_Cartão, [Tipo Midia] = @Tipo_Midia, [Tipo Moradia] = @Tipo_Moradia, [Contador CEP] = @Contador_CEP, [Novo] = @Novo, [CNPJ Empresa] = @CNPJ_Empresa, [Nome Empresa] = @Nome_Empresa, [Código Setor Empresa] = @Código_Setor_Empresa, [Nome Setor Empresa] = @Nome_Setor_Empresa, [Código Tipo Funcionário] = @Código_Tipo_Funcionário, [Nome Tipo Funcionário] = @Nome_Tipo_Funcionário, [Numero Cracha] = @Numero_Cracha, [IBGE Municipio] = @IBGE_Municipio, [IBGE UF] = @IBGE_UF, [Numero] = @Numero, [Complemento] = @Complemento, [DDD_Celular] = @DDD_Celular, [Telefone_Celular] = @Telefone_Celular, [DDD_Comercial] = @DDD_Comercial, [Telefone_comercial] = @Telefone_Comercial, [Email_Alternativo] = @Email_Alternativo, [Codigo_Regiao] = @Codigo_Regiao, [Contato_Comercial] = @Contato_Comercial, [DDD_FAX] = @DDD_FAX, [Tipo_Pessoa] = @Tipo_Pessoa, [FidelidadeWeb] = @FidelidadeWeb, [SolicitarCPFNota] = @SolicitarCPFNota, [CpfNoCupomFiscalFidelidade] = @CpfNoCupomFiscalFidelidade, [NomeTimeFutebol] = @NomeTimeFutebol
+WHERE [Código Cliente] = @Código_Cliente AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Clientes_Update_Registro_PedidoOnline]
 @Codigo_Cliente int = NULL,
@@ -7409,35 +7404,39 @@ CREATE PROCEDURE [Clientes_Update_Registro_PedidoOnline]
 @Telefone varchar(255) = NULL,
 @e_mail varchar(255) = NULL,
 @Taxa_Entrega decimal(18,4) = NULL,
-@Numero_Municipio varchar(255) = NULL,
-@Numero_UF varchar(255) = NULL,
+@Numero_Municipio int = NULL,
+@Numero_UF int = NULL,
 @Numero int = NULL,
 @Complemento varchar(255) = NULL,
-@TipoMidia int = NULL
+@TipoMidia varchar(100) = NULL
 AS
-UPDATE [Clientes] SET [Nome Cliente] = @Nome_Cliente, [Endereço] = @Endereco, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDD] = @DDD, [Telefone] = @Telefone, [Email] = @e_mail, [Taxa Entrega] = @Taxa_Entrega, [Complemento] = @Complemento, [Tipo Midia] = @TipoMidia WHERE [Código Cliente] = @Codigo_Cliente AND [Loja] = @Loja AND [Numero] = @Numero
+-- the online order's customer, with the IBGE numbers of its city and state
+UPDATE [Clientes] SET [Nome Cliente] = @Nome_Cliente, [Endereço] = @Endereco, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDD] = @DDD, [Telefone] = @Telefone, [e-mail] = @e_mail, [Email] = @e_mail, [Taxa Entrega] = @Taxa_Entrega, [IBGE Municipio] = @Numero_Municipio, [IBGE_Municipio] = @Numero_Municipio, [IBGE UF] = @Numero_UF, [Numero] = @Numero, [Complemento] = @Complemento, [Tipo Midia] = @TipoMidia
+WHERE [Código Cliente] = @Codigo_Cliente AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cofre_Movimento_Delete]
 @Numero_Controle int = NULL,
-@Código_Loja int = NULL
+@Loja int = NULL,
+@Deletado bit = NULL
 AS
-DELETE FROM [Movimentação Cofre] WHERE [Numero Controle] = @Numero_Controle AND [Código Loja] = @Código_Loja
+-- the movement is kept, flagged as deleted
+UPDATE [Movimentação Cofre] SET [Deletado] = @Deletado WHERE [Numero Controle] = @Numero_Controle AND [Nº Loja] = @Loja
 GO
 CREATE PROCEDURE [Cofre_Movimento_Insert]
 @CaixaData datetime = NULL,
-@OperaçãoData datetime = NULL,
+@OperacaoData datetime = NULL,
 @Operador varchar(255) = NULL,
-@Campo_1_14 varchar(255) = NULL,
+@Campo_1_2 decimal(18,4) = NULL,
 @Campo_1_4 decimal(18,4) = NULL,
 @Campo_1_5 decimal(18,4) = NULL,
-@Campo_1_142 decimal(18,4) = NULL,
+@Campo_1_14 decimal(18,4) = NULL,
 @Campo_1_15 decimal(18,4) = NULL,
 @Campo_1_17 decimal(18,4) = NULL,
 @Campo_1_18 decimal(18,4) = NULL,
-@Campo_1_2 varchar(255) = NULL,
+@Campo_2_4 decimal(18,4) = NULL,
 @Campo_2_6 decimal(18,4) = NULL,
-@Campo_3_3 varchar(255) = NULL,
-@Campo_3_32 decimal(18,4) = NULL,
+@Campo_3_2 decimal(18,4) = NULL,
+@Campo_3_3 decimal(18,4) = NULL,
 @Campo_3_4 decimal(18,4) = NULL,
 @Campo_3_5 decimal(18,4) = NULL,
 @Campo_3_6 decimal(18,4) = NULL,
@@ -7446,42 +7445,52 @@ CREATE PROCEDURE [Cofre_Movimento_Insert]
 @Campo_3_9 decimal(18,4) = NULL,
 @Campo_3_10 decimal(18,4) = NULL,
 @Campo_3_11 decimal(18,4) = NULL,
-@Campo_4_4 varchar(255) = NULL,
+@Campo_4_1 decimal(18,4) = NULL,
 @Campo_4_2 decimal(18,4) = NULL,
 @Campo_4_3 decimal(18,4) = NULL,
-@Campo_4_42 decimal(18,4) = NULL,
+@Campo_4_4 decimal(18,4) = NULL,
 @Campo_4_5 decimal(18,4) = NULL,
 @Campo_4_6 decimal(18,4) = NULL,
-@arzHistorico varchar(255) = NULL,
+@Historico varchar(255) = NULL,
 @Finalizado bit = NULL,
-@Código_Loja int = NULL,
-@GUID varchar(255) = NULL,
-@arzDeletado bit = NULL
+@Loja int = NULL,
+@GUID varchar(50) = NULL,
+@Deletado bit = NULL
 AS
-INSERT INTO [Movimentação Cofre] ([Campo 1.14], [Campo 1.2], [Campo 3.3], [Campo 4.4], [Finalizado], [Código Loja], [GUID]) VALUES (@Campo_1_14, @Campo_1_2, @Campo_3_3, @Campo_4_4, @Finalizado, @Código_Loja, @GUID)
+-- the safe's movement of the register day @CaixaData; its control number is the store's next
+DECLARE @NumeroControle int
+SELECT @NumeroControle = ISNULL(MAX([Numero Controle]), 0) + 1 FROM [Movimentação Cofre] WHERE [Nº Loja] = @Loja
+INSERT INTO [Movimentação Cofre] ([Numero Controle], [Data Caixa], [Data Operação], [Operador], [Campo 1.2], [Campo 1.4], [Campo 1.5], [Campo 1.14], [Campo 1.15], [Campo 1.17], [Campo 1.18], [Campo 2.4], [Campo 2.6], [Campo 3.2], [Campo 3.3], [Campo 3.4], [Campo 3.5], [Campo 3.6], [Campo 3.7], [Campo 3.8], [Campo 3.9], [Campo 3.10], [Campo 3.11], [Campo 4.1], [Campo 4.2], [Campo 4.3], [Campo 4.4], [Campo 4.5], [Campo 4.6], [Histórico], [Finalizado], [Nº Loja], [Código Loja], [GUID], [Deletado])
+VALUES (@NumeroControle, @CaixaData, @OperacaoData, @Operador, @Campo_1_2, @Campo_1_4, @Campo_1_5, @Campo_1_14, @Campo_1_15, @Campo_1_17, @Campo_1_18, @Campo_2_4, @Campo_2_6, @Campo_3_2, @Campo_3_3, @Campo_3_4, @Campo_3_5, @Campo_3_6, @Campo_3_7, @Campo_3_8, @Campo_3_9, @Campo_3_10, @Campo_3_11, @Campo_4_1, @Campo_4_2, @Campo_4_3, @Campo_4_4, @Campo_4_5, @Campo_4_6, @Historico, @Finalizado, @Loja, @Loja, @GUID, @Deletado)
 GO
 CREATE PROCEDURE [Cofre_Movimento_Select]
 @Data datetime = NULL,
-@SelecaoLojaC decimal(18,4) = NULL,
-@p3 varchar(255) = NULL
+@Loja int = NULL,
+@Comparacao varchar(2) = NULL
 AS
-SELECT * FROM [Movimentação Cofre]
+-- @Comparacao '=': the movement of the day @Data; '<': the last one before it; '>': the first one after it. @Loja NULL: every store
+IF @Comparacao = '<'
+SELECT TOP 1 * FROM [Movimentação Cofre] WHERE [Data Caixa] < @Data AND (@Loja IS NULL OR [Nº Loja] = @Loja) AND ISNULL([Deletado], 0) = 0 ORDER BY [Data Caixa] DESC
+ELSE IF @Comparacao = '>'
+SELECT TOP 1 * FROM [Movimentação Cofre] WHERE [Data Caixa] > @Data AND (@Loja IS NULL OR [Nº Loja] = @Loja) AND ISNULL([Deletado], 0) = 0 ORDER BY [Data Caixa]
+ELSE
+SELECT * FROM [Movimentação Cofre] WHERE [Data Caixa] = @Data AND (@Loja IS NULL OR [Nº Loja] = @Loja) AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Cofre_Movimento_Update]
 @CaixaData datetime = NULL,
-@OperaçãoData datetime = NULL,
+@OperacaoData datetime = NULL,
 @Operador varchar(255) = NULL,
-@Campo_1_14 varchar(255) = NULL,
+@Campo_1_2 decimal(18,4) = NULL,
 @Campo_1_4 decimal(18,4) = NULL,
 @Campo_1_5 decimal(18,4) = NULL,
-@Campo_1_142 decimal(18,4) = NULL,
+@Campo_1_14 decimal(18,4) = NULL,
 @Campo_1_15 decimal(18,4) = NULL,
 @Campo_1_17 decimal(18,4) = NULL,
 @Campo_1_18 decimal(18,4) = NULL,
-@Campo_1_2 varchar(255) = NULL,
+@Campo_2_4 decimal(18,4) = NULL,
 @Campo_2_6 decimal(18,4) = NULL,
-@Campo_3_3 varchar(255) = NULL,
-@Campo_3_32 decimal(18,4) = NULL,
+@Campo_3_2 decimal(18,4) = NULL,
+@Campo_3_3 decimal(18,4) = NULL,
 @Campo_3_4 decimal(18,4) = NULL,
 @Campo_3_5 decimal(18,4) = NULL,
 @Campo_3_6 decimal(18,4) = NULL,
@@ -7490,18 +7499,19 @@ CREATE PROCEDURE [Cofre_Movimento_Update]
 @Campo_3_9 decimal(18,4) = NULL,
 @Campo_3_10 decimal(18,4) = NULL,
 @Campo_3_11 decimal(18,4) = NULL,
-@Campo_4_4 varchar(255) = NULL,
+@Campo_4_1 decimal(18,4) = NULL,
 @Campo_4_2 decimal(18,4) = NULL,
 @Campo_4_3 decimal(18,4) = NULL,
-@Campo_4_42 decimal(18,4) = NULL,
+@Campo_4_4 decimal(18,4) = NULL,
 @Campo_4_5 decimal(18,4) = NULL,
 @Campo_4_6 decimal(18,4) = NULL,
-@arzHistorico varchar(255) = NULL,
+@Historico varchar(255) = NULL,
 @Finalizado bit = NULL,
-@Código_Loja int = NULL,
-@Numero_Controle int = NULL
+@Loja int = NULL,
+@NumeroControle int = NULL
 AS
-UPDATE [Movimentação Cofre] SET [Campo 1.14] = @Campo_1_14, [Campo 1.2] = @Campo_1_2, [Campo 3.3] = @Campo_3_3, [Campo 4.4] = @Campo_4_4, [Finalizado] = @Finalizado WHERE [Código Loja] = @Código_Loja AND [Numero Controle] = @Numero_Controle
+UPDATE [Movimentação Cofre] SET [Data Caixa] = @CaixaData, [Data Operação] = @OperacaoData, [Operador] = @Operador, [Campo 1.2] = @Campo_1_2, [Campo 1.4] = @Campo_1_4, [Campo 1.5] = @Campo_1_5, [Campo 1.14] = @Campo_1_14, [Campo 1.15] = @Campo_1_15, [Campo 1.17] = @Campo_1_17, [Campo 1.18] = @Campo_1_18, [Campo 2.4] = @Campo_2_4, [Campo 2.6] = @Campo_2_6, [Campo 3.2] = @Campo_3_2, [Campo 3.3] = @Campo_3_3, [Campo 3.4] = @Campo_3_4, [Campo 3.5] = @Campo_3_5, [Campo 3.6] = @Campo_3_6, [Campo 3.7] = @Campo_3_7, [Campo 3.8] = @Campo_3_8, [Campo 3.9] = @Campo_3_9, [Campo 3.10] = @Campo_3_10, [Campo 3.11] = @Campo_3_11, [Campo 4.1] = @Campo_4_1, [Campo 4.2] = @Campo_4_2, [Campo 4.3] = @Campo_4_3, [Campo 4.4] = @Campo_4_4, [Campo 4.5] = @Campo_4_5, [Campo 4.6] = @Campo_4_6, [Histórico] = @Historico, [Finalizado] = @Finalizado
+WHERE [Numero Controle] = @NumeroControle AND [Nº Loja] = @Loja
 GO
 CREATE PROCEDURE [Coletores_Insert]
 @Crt decimal(18,4) = NULL,
