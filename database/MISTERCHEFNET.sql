@@ -939,7 +939,24 @@ CREATE TABLE [Comissões Local] (
 [Nº Cupom] int NULL,
 [Data Caixa] datetime NULL,
 [Nº Caixa] int NULL,
-[Loja] int NULL
+[Loja] int NULL,
+[Data/Hora] datetime NULL,
+[Operador] varchar(100) NULL,
+[Período] varchar(100) NULL,
+[Retirada] bit NULL DEFAULT 0,
+[Valor Base] decimal(18,4) NULL,
+[Tempo Combinado] int NULL,
+[Tempo Entrega] int NULL,
+[Tempo Total Entrega] decimal(18,4) NULL,
+[Tempo Preparo] int NULL,
+[Retirada Balcão] bit NULL DEFAULT 0,
+[Loja Cliente] int NULL,
+[Código Cliente] int NULL,
+[Exportar Live] bit NULL DEFAULT 0,
+[GuidNfe] varchar(50) NULL,
+[GuidVenda] varchar(50) NULL,
+[Comissão Serviço] bit NULL DEFAULT 0,
+[ComissaoAgenteTuristico] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Composições] (
@@ -1114,6 +1131,11 @@ CREATE TABLE [Conciliação de Caixa] (
 [Tipo Pagamento] varchar(100) NULL,
 [Valor Apurado Original] decimal(18,4) NULL,
 [Data Vencimento] datetime NULL,
+[Código Conta] int NULL,
+[Operador] varchar(100) NULL,
+[Credor] varchar(100) NULL,
+[Plano Contas 1] varchar(100) NULL,
+[Plano Contas 2] varchar(100) NULL,
 CONSTRAINT [PK_Conciliação de Caixa] PRIMARY KEY ([Controle])
 )
 GO
@@ -1804,7 +1826,8 @@ GO
 CREATE TABLE [Configurações Usuarios] (
 [Codigo] float NULL DEFAULT 0,
 [Operador] varchar(100) NULL,
-[Caixa] int NULL DEFAULT 0
+[Caixa] int NULL DEFAULT 0,
+[Data Atualização] datetime NULL
 )
 GO
 CREATE TABLE [Configurações Vendas] (
@@ -7656,44 +7679,52 @@ AS
 UPDATE [Combo] SET [Descricao] = @Descricao, [ValorDesconto] = @ValorDesconto, [Operador] = @Operador, [DataAtualizacao] = GETDATE() WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComissoesLocal_Insert]
-@ConfigAgenteCodigo varchar(255) = NULL,
-@DayHour datetime = NULL,
+@CodigoVendedor int = NULL,
+@DataHora datetime = NULL,
 @Nº_Cupom int = NULL,
 @Valor decimal(18,4) = NULL,
-@ConfigAgenteNome varchar(255) = NULL,
 @Operador varchar(255) = NULL,
-@ConfigPeriodo decimal(18,4) = NULL,
+@Periodo varchar(100) = NULL,
 @Repique bit = NULL,
-@ConfigLoja decimal(18,4) = NULL,
+@Loja int = NULL,
 @IsEntrega bit = NULL,
 @IsRetirada bit = NULL,
-@CaixaNumero decimal(18,4) = NULL,
+@CaixaNumero int = NULL,
 @Data_Caixa datetime = NULL,
-@p14 bit = NULL,
-@Valor2 decimal(18,4) = NULL,
-@p16 bit = NULL,
-@TempoPrevisto decimal(18,4) = NULL,
-@TempoEntrega decimal(18,4) = NULL,
+@GravarEmMoviment bit = NULL,
+@ValorBase decimal(18,4) = NULL,
+@EntregaProgramada bit = NULL,
+@TempoPrevisto int = NULL,
+@TempoEntrega int = NULL,
 @TempoRetirada decimal(18,4) = NULL,
-@TempoSaida decimal(18,4) = NULL,
+@TempoSaida int = NULL,
 @bRetirouNoBalcao bit = NULL,
-@LojaCliente decimal(18,4) = NULL,
-@CodigoCliente decimal(18,4) = NULL,
+@LojaCliente int = NULL,
+@CodigoCliente int = NULL,
 @expLive bit = NULL,
-@guidNFE varchar(255) = NULL,
-@NULL varchar(255) = NULL,
-@guidVendaGravar varchar(255) = NULL,
-@p28 bit = NULL,
-@p29 bit = NULL,
-@p30 bit = NULL,
-@p31 bit = NULL
+@guidNFE varchar(50) = NULL,
+@guidVenda varchar(50) = NULL,
+@ComissaoServico bit = NULL,
+@ComissaoAgente bit = NULL
 AS
-INSERT INTO [Comissões Local] ([Nº Cupom], [Valor], [Repique], [Data Caixa]) VALUES (@Nº_Cupom, @Valor, @Repique, @Data_Caixa)
+-- the waiter's (or the counter agent's) commission on the sale; the delivery times in minutes:
+-- agreed (@TempoPrevisto), delivery, order to return (@TempoRetirada) and order to departure (@TempoSaida)
+INSERT INTO [Comissões Local] ([Código Vendedor], [Data/Hora], [Nº Cupom], [Valor], [Operador], [Período], [Repique], [Loja], [Entrega], [Retirada], [Nº Caixa], [Data Caixa], [Gravar em moviment], [Valor Base], [Entrega_Programada], [Tempo Combinado], [Tempo Entrega], [Tempo Total Entrega], [Tempo Preparo], [Retirada Balcão], [Loja Cliente], [Código Cliente], [Exportar Live], [GuidNfe], [GuidVenda], [Comissão Serviço], [ComissaoAgenteTuristico])
+VALUES (@CodigoVendedor, @DataHora, @Nº_Cupom, @Valor, @Operador, @Periodo, @Repique, @Loja, @IsEntrega, @IsRetirada, @CaixaNumero, @Data_Caixa, @GravarEmMoviment, @ValorBase, @EntregaProgramada, @TempoPrevisto, @TempoEntrega, @TempoRetirada, @TempoSaida, @bRetirouNoBalcao, @LojaCliente, @CodigoCliente, @expLive, @guidNFE, @guidVenda, @ComissaoServico, @ComissaoAgente)
 GO
 CREATE PROCEDURE [ComissoesSelecionaListaAtendentesPercentual]
-@p1 varchar(255) = NULL
+@Mesa int = NULL,
+@TipoAtendimento varchar(100) = NULL
 AS
-SELECT * FROM [Comissões]
+-- the waiters who launched the table's (order's) items, each with its share of the total;
+-- a sales order ('PedidoVenda') gives each waiter's own amount instead
+DECLARE @Total decimal(18,4)
+SELECT @Total = SUM(ISNULL([Quantidade], 0) * ISNULL([Preço], 0)) FROM [Movimentação] WHERE [MESA] = @Mesa AND [Garçom] IS NOT NULL
+IF @TipoAtendimento = 'PedidoVenda'
+SELECT [Garçom], SUM(ISNULL([Quantidade], 0) * ISNULL([Preço], 0)) AS [Percentual] FROM [Movimentação] WHERE [MESA] = @Mesa AND [Garçom] IS NOT NULL GROUP BY [Garçom]
+ELSE
+SELECT [Garçom], CASE WHEN ISNULL(@Total, 0) = 0 THEN 1.0 / COUNT(DISTINCT [Garçom]) ELSE SUM(ISNULL([Quantidade], 0) * ISNULL([Preço], 0)) / @Total END AS [Percentual]
+FROM [Movimentação] WHERE [MESA] = @Mesa AND [Garçom] IS NOT NULL GROUP BY [Garçom]
 GO
 CREATE PROCEDURE [Composicao_Select]
 @Código_Composto int = NULL,
@@ -7707,49 +7738,53 @@ DELETE FROM [Composições]
 GO
 CREATE PROCEDURE [Composicoes_Almoxarifado_Select]
 @Código_Produto float = NULL,
-@QuantidadeSaida decimal(18,4) = NULL
+@QuantidadeSaida decimal(18,4) = NULL,
+@Guid varchar(50) = NULL
 AS
-SELECT * FROM [Composições] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto)
+-- the components written for one warehouse exit (@Guid) of the composed product
+-- unused: @QuantidadeSaida (the exit's component rows already hold their quantities for it)
+SELECT [Quantidade], [Nome Produto], [Código Produto], [Preço] AS [Preço Venda], [GUID] AS [Guid], [Processado], [Composto]
+FROM [Almoxarifado Composições] WHERE [Código Composto] = @Código_Produto AND [GUID Composto] = @Guid
 GO
 CREATE PROCEDURE [Composicoes_Insert]
-@STR varchar(255) = NULL,
-@STR2 varchar(255) = NULL,
-@STR3 varchar(255) = NULL,
-@STR4 varchar(255) = NULL,
-@STR5 varchar(255) = NULL,
-@STR6 varchar(255) = NULL,
+@Codigo_Composto int = NULL,
+@Codigo_Composicao int = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Loja int = NULL,
+@Operador varchar(255) = NULL,
+@Data_Atualizacao datetime = NULL,
 @Exibir_Venda bit = NULL
 AS
-INSERT INTO [Composições] ([Exibir Venda]) VALUES (@Exibir_Venda)
+-- one component (@Codigo_Composicao) of the composed product @Codigo_Composto
+INSERT INTO [Composições] ([Código Composto], [Código Composição], [Quantidade], [LOJA], [Operador], [Data Atualização], [Exibir Venda])
+VALUES (@Codigo_Composto, @Codigo_Composicao, @Quantidade, @Loja, @Operador, @Data_Atualizacao, @Exibir_Venda)
 GO
 CREATE PROCEDURE [Conciliacao_Inserir_Recebimentos]
 @Loja int = NULL,
+@Data_Caixa datetime = NULL,
 @Nº_Caixa int = NULL,
-@Caixa decimal(18,4) = NULL,
 @Nº_Fechamento int = NULL,
 @Operador varchar(255) = NULL,
 @Tipo_Pagamento varchar(255) = NULL,
 @Lote varchar(255) = NULL,
 @Valor decimal(18,4) = NULL,
-@ContaDeposito decimal(18,4) = NULL,
-@ValidaFimSemana datetime = NULL,
+@ContaDeposito varchar(100) = NULL,
 @Vencimento datetime = NULL,
-@Valor2 decimal(18,4) = NULL,
-@p13 decimal(18,4) = NULL,
-@FormataPreco decimal(18,4) = NULL,
-@ERCENTUAL decimal(18,4) = NULL,
-@p16 bit = NULL,
-@p17 bit = NULL,
+@ValorLiquido decimal(18,4) = NULL,
+@Taxa decimal(18,4) = NULL,
+@Compensado bit = NULL,
 @Cartao bit = NULL,
 @Ticket bit = NULL,
-@Caixa2 datetime = NULL,
-@Período varchar(255) = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL,
+@DataHoraAbertura datetime = NULL,
+@Período varchar(100) = NULL,
+@Plano1 varchar(100) = NULL,
+@Plano2 varchar(100) = NULL,
 @Controle int = NULL,
 @NumeroDocumentoDebitoAutomatico decimal(18,4) = NULL
 AS
-INSERT INTO [Conciliação de Caixa] ([Loja], [Nº Caixa], [Nº Fechamento], [Tipo Pagamento], [Período]) VALUES (@Loja, @Nº_Caixa, @Nº_Fechamento, @Tipo_Pagamento, @Período)
+-- one receipt of the register's closing: its gross and net (after the card fee @Taxa, a percentage) amounts and due date
+INSERT INTO [Recebimentos] ([Loja], [Data Caixa], [Nº Caixa], [Nº Fechamento], [Data Operacao], [Operador], [Tipo Pagamento], [Lote], [Valor Total], [Conta Depósito], [Data Vencimento], [Valor Líquido], [Taxa], [Compensado], [Cartão], [Ticket], [Data/Hora Abertura], [Período], [Plano Contas 1], [Plano Contas 2], [N Controle], [NumeroDocumentoDebitoAutomatico])
+VALUES (@Loja, @Data_Caixa, @Nº_Caixa, @Nº_Fechamento, GETDATE(), @Operador, @Tipo_Pagamento, @Lote, @Valor, @ContaDeposito, @Vencimento, @ValorLiquido, @Taxa, @Compensado, @Cartao, @Ticket, @DataHoraAbertura, @Período, @Plano1, @Plano2, @Controle, @NumeroDocumentoDebitoAutomatico)
 GO
 CREATE PROCEDURE [Conciliacao_Pendentes_Carrega_Grade]
 @Loja int = NULL
@@ -7762,11 +7797,15 @@ CREATE PROCEDURE [Conciliacao_Seleciona_Data_Vcto]
 @Cartao bit = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Conciliação de Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the days to the due date and the fee of the card (@Cartao 1) or the meal ticket named @Tipo_Pagamento
+IF @Cartao = 1
+SELECT [No Dias], [Desconto], [Fechar Data Caixa] FROM [Cartões Crédito] WHERE [Nome Cartão] = @Tipo_Pagamento AND (@Loja IS NULL OR [Loja] = @Loja OR [Loja] IS NULL)
+ELSE
+SELECT [No Dias], [Desconto], CAST(0 AS bit) AS [Fechar Data Caixa] FROM [Tickets] WHERE [Nome Ticket] = @Tipo_Pagamento AND (@Loja IS NULL OR [Loja] = @Loja OR [Loja] IS NULL)
 GO
 CREATE PROCEDURE [Conciliacao_Update]
 @Valor_Apurado decimal(18,4) = NULL,
-@CodigoConta decimal(18,4) = NULL,
+@CodigoConta int = NULL,
 @DataVcto datetime = NULL,
 @Operador varchar(255) = NULL,
 @Controle int = NULL,
@@ -7774,7 +7813,9 @@ CREATE PROCEDURE [Conciliacao_Update]
 @Plano1 varchar(255) = NULL,
 @Plano2 varchar(255) = NULL
 AS
-UPDATE [Conciliação de Caixa] SET [Valor Apurado] = @Valor_Apurado WHERE [Controle] = @Controle
+-- the amount found for the closing's payment line, with the account, due date and chart of accounts it goes to
+UPDATE [Conciliação de Caixa] SET [Valor Apurado] = @Valor_Apurado, [Código Conta] = @CodigoConta, [Data Vencimento] = @DataVcto, [Operador] = @Operador, [Credor] = @Credor, [Plano Contas 1] = @Plano1, [Plano Contas 2] = @Plano2
+WHERE [Controle] = @Controle
 GO
 CREATE PROCEDURE [CONFIG_PEDIDO_VENDA_Select]
 AS
@@ -8322,10 +8363,10 @@ GO
 CREATE PROCEDURE [Configuracao_Usuarios_Inserir]
 @Codigo float = NULL,
 @Operador varchar(255) = NULL,
-@p3 datetime = NULL,
+@DataAtualizacao datetime = NULL,
 @Caixa int = NULL
 AS
-INSERT INTO [Configurações Usuarios] ([Codigo], [Operador], [Caixa]) VALUES (@Codigo, @Operador, @Caixa)
+INSERT INTO [Configurações Usuarios] ([Codigo], [Operador], [Data Atualização], [Caixa]) VALUES (@Codigo, @Operador, @DataAtualizacao, @Caixa)
 GO
 CREATE PROCEDURE [Configuracao_Vendas_Update]
 @Cobrar_Serviço bit = NULL,
@@ -8406,7 +8447,6 @@ AS
 UPDATE [Configurações Convenio09] SET [TransmitirDadosReducaoZSefaz] = @TransmitirDadosReducaoZSefaz, [ProgramarHorarioVeraoImpressoraFiscal] = @ProgramarHorarioVeraoImpressoraFiscal, [Ativar Guilhotinha Fechamento Cupom] = @Ativar_Guilhotinha_Fechamento_Cupom, [ImprimeCupomAdicionalFechamento] = @ImprimeCupomAdicionalFechamento
 GO
 CREATE PROCEDURE [Configuracoes_Entrega]
-@p1 varchar(255) = NULL
 AS
 SELECT * FROM [Configurações Entrega]
 GO
