@@ -2078,6 +2078,10 @@ CREATE TABLE [Conta Corrente Assinada] (
 [Telefone_Comercial] varchar(20) NULL,
 [Tipo_Pessoa] int NULL,
 [CONTROLE] int IDENTITY(1,1) NOT NULL,
+[Operador Delete] varchar(100) NULL,
+[Data Delete] datetime NULL,
+[Motivo Delete] varchar(255) NULL,
+[Exportar Live] bit NULL DEFAULT 0,
 CONSTRAINT [PK_Conta Corrente Assinada] PRIMARY KEY ([CONTROLE])
 )
 GO
@@ -8599,78 +8603,94 @@ CREATE PROCEDURE [Conta_Corrente_Assinada_Delete]
 @Operador varchar(255) = NULL,
 @DataDelete datetime = NULL,
 @MotivoDelete varchar(255) = NULL,
-@Nothing varchar(255) = NULL,
-@GuidVenda varchar(255) = NULL,
-@SelecionaSaldoContaCorrente decimal(18,4) = NULL
+@GuidNfe varchar(50) = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-DELETE FROM [Conta Corrente Assinada] WHERE [Data Caixa] = @Data_Caixa AND [Nº Cupom] = @Nº_Cupom AND [Loja] = @Loja AND [Deletado] = @Deletado AND [Operador] = @Operador AND [GuidVenda] = @GuidVenda
+-- the signed-account entries of a cancelled sale are kept, flagged as deleted with who, when and why;
+-- an invoice's entries are found by @GuidNfe, a receipt's by its day, number and sale
+IF @GuidNfe IS NOT NULL
+UPDATE [Conta Corrente Assinada] SET [Deletado] = @Deletado, [Operador Delete] = @Operador, [Data Delete] = @DataDelete, [Motivo Delete] = @MotivoDelete
+WHERE [GuidNfe] = @GuidNfe AND [Loja] = @Loja
+ELSE
+UPDATE [Conta Corrente Assinada] SET [Deletado] = @Deletado, [Operador Delete] = @Operador, [Data Delete] = @DataDelete, [Motivo Delete] = @MotivoDelete
+WHERE [Data Caixa] = @Data_Caixa AND [Nº Cupom] = @Nº_Cupom AND [Loja] = @Loja AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
 GO
 CREATE PROCEDURE [Conta_Corrente_Assinada_Inserir]
 @DayOp datetime = NULL,
 @DayCaixa datetime = NULL,
 @Código_Cliente int = NULL,
-@Entrada bit = NULL,
-@Saida bit = NULL,
-@saldoCliente decimal(18,4) = NULL,
+@Entrada decimal(18,4) = NULL,
+@Saida decimal(18,4) = NULL,
+@Saldo decimal(18,4) = NULL,
 @Nº_Cupom int = NULL,
 @Nº_Caixa int = NULL,
 @Loja int = NULL,
-@p10 bit = NULL,
-@p11 bit = NULL,
-@ljCliente decimal(18,4) = NULL,
-@Formata_Variant_Dados varchar(255) = NULL,
+@GravarEmMoviment bit = NULL,
+@Deletado bit = NULL,
+@LojaCliente int = NULL,
+@Periodo varchar(100) = NULL,
 @Pre_Pago bit = NULL,
-@cxUnificado decimal(18,4) = NULL,
-@Formata_Variant_Dados2 varchar(255) = NULL,
+@CaixaUnificado int = NULL,
+@COO int = NULL,
 @DayMov datetime = NULL,
 @expLive bit = NULL,
 @Ordem_Nota_Fiscal int = NULL,
-@GuidNfe varchar(255) = NULL,
-@NULL varchar(255) = NULL,
-@GuidVenda varchar(255) = NULL,
-@NULL2 varchar(255) = NULL,
+@GuidNfe varchar(50) = NULL,
+@GuidVenda varchar(50) = NULL,
 @Entrega_Programada bit = NULL
 AS
-INSERT INTO [Conta Corrente Assinada] ([Código Cliente], [Entrada], [Saida], [Nº Cupom], [Nº Caixa], [Loja], [Pre Pago], [Ordem Nota Fiscal], [GuidNfe], [GuidVenda], [Entrega_Programada]) VALUES (@Código_Cliente, @Entrada, @Saida, @Nº_Cupom, @Nº_Caixa, @Loja, @Pre_Pago, @Ordem_Nota_Fiscal, @GuidNfe, @GuidVenda, @Entrega_Programada)
+-- one entry of the customer's signed account; @Saldo is the balance before it
+INSERT INTO [Conta Corrente Assinada] ([Data Operação], [Data Caixa], [Código Cliente], [Entrada], [Saida], [Saldo], [Nº Cupom], [Nº Caixa], [Loja], [Gravar em Moviment], [Deletado], [Loja Cliente], [Período], [Pre Pago], [Nº Caixa Unificado], [COO], [Data Movimento], [Exportar Live], [Ordem Nota Fiscal], [GuidNfe], [GuidVenda], [Entrega_Programada])
+VALUES (@DayOp, @DayCaixa, @Código_Cliente, @Entrada, @Saida, @Saldo, @Nº_Cupom, @Nº_Caixa, @Loja, @GravarEmMoviment, @Deletado, @LojaCliente, @Periodo, @Pre_Pago, @CaixaUnificado, @COO, @DayMov, @expLive, @Ordem_Nota_Fiscal, @GuidNfe, @GuidVenda, @Entrega_Programada)
+UPDATE [Conta Corrente Assinada] SET [N Controle] = [CONTROLE] WHERE [CONTROLE] = SCOPE_IDENTITY()
 GO
 CREATE PROCEDURE [Conta_Corrente_Assinada_Insert_Baixa]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL,
 @Deletado bit = NULL,
-@LjCliente decimal(18,4) = NULL,
+@LjCliente int = NULL,
 @Pre_Pago bit = NULL,
 @DataHoraBaixa datetime = NULL,
-@Formata_DataRelatorios_Dados_ST varchar(255) = NULL,
-@Formata_DataRelatorios_Dados_ST2 varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL
 AS
-INSERT INTO [Conta Corrente Assinada] ([Loja], [Deletado], [Pre Pago]) VALUES (@Loja, @Deletado, @Pre_Pago)
+-- settles the customer's signed account for the period: one entry paying what its entries from @DataInicio to @DataFim left open
+DECLARE @Aberto decimal(18,4)
+SELECT @Aberto = SUM(ISNULL([Saida], 0) - ISNULL([Entrada], 0)) FROM [Conta Corrente Assinada]
+WHERE [Código Cliente] = @Codigo AND [Loja Cliente] = @LjCliente AND [Data Operação] >= @DataInicio AND [Data Operação] <= @DataFim AND ISNULL([Deletado], 0) = 0
+INSERT INTO [Conta Corrente Assinada] ([Data Operação], [Data Caixa], [Código Cliente], [Loja Cliente], [Loja], [Entrada], [Saida], [Deletado], [Pre Pago])
+VALUES (@DataHoraBaixa, @DataHoraBaixa, @Codigo, @LjCliente, @Loja, ISNULL(@Aberto, 0), 0, @Deletado, @Pre_Pago)
+UPDATE [Conta Corrente Assinada] SET [N Controle] = [CONTROLE] WHERE [CONTROLE] = SCOPE_IDENTITY()
 GO
 CREATE PROCEDURE [Conta_Corrente_Assinada_Vincula_Cancelamento]
 AS
 SELECT * FROM [Conta Corrente Assinada]
 GO
 CREATE PROCEDURE [Conta_Corrente_Filtra_Grade]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL,
-@Loja2 decimal(18,4) = NULL,
 @DataBusca1 datetime = NULL,
 @DataBusca2 datetime = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Caixa] BETWEEN @DataBusca1 AND @DataBusca2
+-- the customer's signed-account entries of the register days from @DataBusca1 to @DataBusca2
+SELECT * FROM [Conta Corrente Assinada] WHERE [Código Cliente] = @Codigo AND [Loja] = @Loja AND [Data Caixa] BETWEEN @DataBusca1 AND @DataBusca2 AND ISNULL([Deletado], 0) = 0
+ORDER BY [Data Caixa], [CONTROLE]
 GO
 CREATE PROCEDURE [Conta_Corrente_Listagem_Cliente]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Conta Corrente Assinada] WHERE [Código Cliente] = @Codigo AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 ORDER BY [Data Caixa], [CONTROLE]
 GO
 CREATE PROCEDURE [Conta_Corrente_Recalcula_Saldo]
-@CONTROLE varchar(255) = NULL,
+@CONTROLE int = NULL,
 @Código_Cliente int = NULL,
 @Loja int = NULL,
 @ValorDiferenca decimal(18,4) = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@CONTROLE IS NULL OR [CONTROLE] = @CONTROLE) AND (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- a removed entry changes by @ValorDiferenca the balance kept on it and on the customer's later entries
+UPDATE [Conta Corrente Assinada] SET [Saldo] = ISNULL([Saldo], 0) + @ValorDiferenca
+WHERE [Código Cliente] = @Código_Cliente AND [Loja] = @Loja AND [CONTROLE] >= @CONTROLE
 GO
 CREATE PROCEDURE [Conta_Corrente_Seleciona_Registro]
 @Nº_Cupom int = NULL,
@@ -8679,7 +8699,7 @@ CREATE PROCEDURE [Conta_Corrente_Seleciona_Registro]
 @Nº_Caixa int = NULL,
 @GuidVenda varchar(255) = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@Nº_Cupom IS NULL OR [Nº Cupom] = @Nº_Cupom) AND (@Loja IS NULL OR [Loja] = @Loja) AND (@Nº_Caixa IS NULL OR [Nº Caixa] = @Nº_Caixa) AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
+SELECT * FROM [Conta Corrente Assinada] WHERE [Nº Cupom] = @Nº_Cupom AND [Data Caixa] = @Data_Caixa AND [Loja] = @Loja AND [Nº Caixa] = @Nº_Caixa AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
 GO
 CREATE PROCEDURE [Conta_Corrente_Seleciona_Saldo]
 @Código_Cliente int = NULL,
