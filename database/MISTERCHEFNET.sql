@@ -2242,14 +2242,33 @@ CREATE TABLE [Contas Reimpressas] (
 [Data Caixa] datetime NULL,
 [Data/Hora Reimpressão] datetime NULL,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Nº Cupom] int NULL,
+[Mesa] int NULL,
+[Operador] varchar(100) NULL,
+[Período] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
+[Valor] decimal(18,4) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Contas Reimpressas Local] (
 [Nº Fechamento] int NULL,
 [Nº Caixa] int NULL,
 [Gravar em moviment] bit NULL DEFAULT 0,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Nº Cupom] int NULL,
+[Mesa] int NULL,
+[Operador] varchar(100) NULL,
+[Período] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
+[Valor] decimal(18,4) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] int NULL,
+[Data/Hora Reimpressão] datetime NULL,
+[Código Loja] int NULL
 )
 GO
 CREATE TABLE [Contra Vales Emitidos] (
@@ -2341,6 +2360,7 @@ CREATE TABLE [Cotação de Preços] (
 [Responsável] nvarchar(100) NULL,
 [Preço Compra] money NULL,
 [Unidade Compra] nvarchar(50) NULL,
+[Cotação Loja] bit NULL DEFAULT 0,
 [qtde_produto] decimal(18,4) NULL,
 CONSTRAINT [PK_Cotação de Preços] PRIMARY KEY ([Controle])
 )
@@ -8799,23 +8819,21 @@ GO
 CREATE PROCEDURE [Contas_Fechadas_Update]
 @Nº_Cupom int = NULL,
 @Mesa int = NULL,
-@p3 datetime = NULL,
+@DataHoraFechamento datetime = NULL,
 @Operador varchar(255) = NULL,
 @Periodo varchar(255) = NULL,
 @Valor_Desconto decimal(18,4) = NULL,
 @OperadorDesconto varchar(255) = NULL,
 @ExpliqueDesconto varchar(255) = NULL,
-@arzCliente decimal(18,4) = NULL,
+@Cliente int = NULL,
 @ValidadorDesconto varchar(255) = NULL,
-@Nullo varchar(255) = NULL,
-@Nullo2 varchar(255) = NULL,
-@arzCliente2 decimal(18,4) = NULL,
-@Nullo3 varchar(255) = NULL,
 @ValorDescontoCombo decimal(18,4) = NULL,
 @taxaEntrega decimal(18,4) = NULL,
 @valorDescontoFidelidade decimal(18,4) = NULL
 AS
-UPDATE [Contas Fechadas] SET [Valor Desconto] = @Valor_Desconto, [ValorDescontoCombo] = @ValorDescontoCombo WHERE [Nº Cupom] = @Nº_Cupom AND [Mesa] = @Mesa
+-- the closed bill's closing: its time, operator, period, the discount left after the combo and loyalty ones (with who gave it and why), customer and delivery fee
+UPDATE [Contas Fechadas] SET [Data/Hora Fechamento] = @DataHoraFechamento, [Operador] = @Operador, [Período] = @Periodo, [Valor Desconto] = @Valor_Desconto, [Operador Desconto] = @OperadorDesconto, [Motivo Desconto] = @ExpliqueDesconto, [Código Cliente] = @Cliente, [Validador Desconto] = @ValidadorDesconto, [ValorDescontoCombo] = @ValorDescontoCombo, [Taxa Entrega] = @taxaEntrega, [ValorDescontoFidelidade] = @valorDescontoFidelidade
+WHERE [Nº Cupom] = @Nº_Cupom AND [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega]
 @Loja int = NULL,
@@ -9110,20 +9128,22 @@ UPDATE [Contas a Pagar] SET [Data Atualização] = @DataAtualizacao, [Operador] 
 WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Reimpressas_Inserir]
-@Cupom decimal(18,4) = NULL,
-@Mesa decimal(18,4) = NULL,
+@Cupom int = NULL,
+@Mesa int = NULL,
 @Data_Hora_Reimpressão datetime = NULL,
 @Operador varchar(255) = NULL,
-@Periodo decimal(18,4) = NULL,
+@Periodo varchar(100) = NULL,
 @Motivo varchar(255) = NULL,
 @Valor decimal(18,4) = NULL,
-@Cliente decimal(18,4) = NULL,
+@Cliente int = NULL,
 @Código_Loja int = NULL,
 @GravarEmMoviment bit = NULL,
 @Data_Caixa datetime = NULL,
-@LjCliente decimal(18,4) = NULL
+@LjCliente int = NULL
 AS
-INSERT INTO [Contas Reimpressas] ([Data/Hora Reimpressão], [Código Loja], [Data Caixa]) VALUES (@Data_Hora_Reimpressão, @Código_Loja, @Data_Caixa)
+-- the till's reprinted bill, listed at the register's closing and then moved to [Contas Reimpressas]
+INSERT INTO [Contas Reimpressas Local] ([Nº Cupom], [Mesa], [Data/Hora Reimpressão], [Operador], [Período], [Motivo], [Valor], [Código Cliente], [Código Loja], [Gravar em moviment], [Data Caixa], [Loja Cliente])
+VALUES (@Cupom, @Mesa, @Data_Hora_Reimpressão, @Operador, @Periodo, @Motivo, @Valor, @Cliente, @Código_Loja, @GravarEmMoviment, @Data_Caixa, @LjCliente)
 GO
 CREATE PROCEDURE [ContasFechadasStatus]
 @Mesa int = NULL
@@ -9147,9 +9167,14 @@ AS
 SELECT * FROM [Controle Tablita] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
 GO
 CREATE PROCEDURE [Controle_Tablita_Seleciona_Funcionario]
-@Atendente decimal(18,4) = NULL
+@Atendente int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Controle Tablita]
+-- the waiter and the range of the last tablet block (tablita) handed to it
+SELECT TOP 1 F.[Código Funcionário], F.[Nome Funcionário], F.[Tablita], T.[Tablita Início], T.[Tablita Fim], T.[Tablita Atual]
+FROM [Funcionários] F LEFT JOIN [Tablitas] T ON T.[Código Funcionário] = F.[Código Funcionário] AND T.[Loja] = F.[Loja]
+WHERE F.[Código Funcionário] = @Atendente AND F.[Loja] = @Loja
+ORDER BY T.[Data Operação] DESC
 GO
 CREATE PROCEDURE [ControleAcessoDelete]
 @Operador int = 0,
@@ -9192,42 +9217,43 @@ AND ISNULL([PED], 0) = ISNULL(@PED, 0)
 GO
 CREATE PROCEDURE [CotacaodePrecos_Insert]
 @Código_Cotação int = NULL,
-@p2 datetime = NULL,
-@GetRowCellDisplayText varchar(255) = NULL,
-@GetRowCellDisplayText2 varchar(255) = NULL,
+@Data_Cotacao datetime = NULL,
+@Código_Produto float = NULL,
+@Nome_Produto varchar(255) = NULL,
 @Código_Fornecedor1 int = NULL,
-@null varchar(255) = NULL,
 @Código_Fornecedor2 int = NULL,
-@null2 varchar(255) = NULL,
 @Código_Fornecedor3 int = NULL,
-@null3 varchar(255) = NULL,
 @Código_Fornecedor4 int = NULL,
-@null4 varchar(255) = NULL,
-@GetRowCellDisplayText3 varchar(255) = NULL,
-@GetRowCellDisplayText4 varchar(255) = NULL,
-@GetRowCellDisplayText5 varchar(255) = NULL,
-@GetRowCellDisplayText6 varchar(255) = NULL,
-@GetRowCellDisplayText7 varchar(255) = NULL,
-@GetRowCellDisplayText8 varchar(255) = NULL,
-@GridView2 varchar(255) = NULL,
-@p20 decimal(18,4) = NULL,
-@GetRowCellDisplayText9 varchar(255) = NULL,
-@GetRowCellDisplayText10 varchar(255) = NULL,
-@GridView22 varchar(255) = NULL,
-@p24 bit = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
-@GridView23 varchar(255) = NULL,
-@GetRowCellDisplayText11 varchar(255) = NULL
+@Preço_Fornecedor1 decimal(18,4) = NULL,
+@Preço_Fornecedor2 decimal(18,4) = NULL,
+@Preço_Fornecedor3 decimal(18,4) = NULL,
+@Preço_Fornecedor4 decimal(18,4) = NULL,
+@Grupo varchar(255) = NULL,
+@Subgrupo varchar(255) = NULL,
+@Vencedor int = NULL,
+@Condicao_Pagamento varchar(255) = NULL,
+@Prazo_Entrega datetime = NULL,
+@Sugestao decimal(18,4) = NULL,
+@Encerrado bit = NULL,
+@Responsavel varchar(255) = NULL,
+@Preço_Compra decimal(18,4) = NULL,
+@Unidade_Compra varchar(50) = NULL,
+@Cotacao_Loja bit = NULL,
+@Qtde_Produto decimal(18,4) = NULL
 AS
-INSERT INTO [Cotação de Preços] ([Código Cotação], [Código Fornecedor1], [Código Fornecedor2], [Código Fornecedor3], [Código Fornecedor4]) VALUES (@Código_Cotação, @Código_Fornecedor1, @Código_Fornecedor2, @Código_Fornecedor3, @Código_Fornecedor4)
+-- one product line of a price quotation, with up to four suppliers and their prices;
+-- a stores' quotation (@Cotacao_Loja 1) puts the store and its quantities in the supplier slots
+INSERT INTO [Cotação de Preços] ([Código Cotação], [Data Cotação], [Código Produto], [Nome Produto], [Código Fornecedor1], [Código Fornecedor2], [Código Fornecedor3], [Código Fornecedor4], [Preço Fornecedor1], [Preço Fornecedor2], [Preço Fornecedor3], [Preço Fornecedor4], [Grupo], [Subgrupo], [Vencedor], [Condição Pagamento], [Prazo Entrega], [Sugestão], [Encerrado], [Responsável], [Preço Compra], [Unidade Compra], [Cotação Loja], [qtde_produto])
+VALUES (@Código_Cotação, @Data_Cotacao, @Código_Produto, @Nome_Produto, @Código_Fornecedor1, @Código_Fornecedor2, @Código_Fornecedor3, @Código_Fornecedor4, @Preço_Fornecedor1, @Preço_Fornecedor2, @Preço_Fornecedor3, @Preço_Fornecedor4, @Grupo, @Subgrupo, @Vencedor, @Condicao_Pagamento, @Prazo_Entrega, @Sugestao, @Encerrado, @Responsavel, @Preço_Compra, @Unidade_Compra, @Cotacao_Loja, @Qtde_Produto)
 GO
 CREATE PROCEDURE [CotacaoLojas_Insert]
 @Código_Cotação int = NULL,
-@GetRowCellDisplayText varchar(255) = NULL,
-@GetRowCellDisplayText2 varchar(255) = NULL,
-@GetRowCellDisplayText3 decimal(18,4) = NULL
+@Código_Produto float = NULL,
+@Código_Loja int = NULL,
+@Sugestao_Loja decimal(18,4) = NULL
 AS
-INSERT INTO [Cotação Lojas] ([Código Cotação]) VALUES (@Código_Cotação)
+-- the quantity a store is suggested to order of the quoted product
+INSERT INTO [Cotação Lojas] ([Código Cotação], [Código Produto], [Código Loja], [Sugestão Loja]) VALUES (@Código_Cotação, @Código_Produto, @Código_Loja, @Sugestao_Loja)
 GO
 CREATE PROCEDURE [CST_Carrega_Grade]
 AS
