@@ -2449,7 +2449,19 @@ CREATE TABLE [Descontos] (
 [Código Validador] int NULL,
 [Cortesia] bit NULL DEFAULT 0,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Telefone] varchar(20) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] int NULL,
+[Cartão] bit NULL DEFAULT 0,
+[Cupom Fidelidade] varchar(100) NULL,
+[Exportar Live] bit NULL DEFAULT 0,
+[GuidNfe] varchar(50) NULL,
+[GuidVenda] varchar(50) NULL,
+[Fidelidade] bit NULL DEFAULT 0,
+[Validador] varchar(100) NULL,
+[Valor Desconto Combo] decimal(18,4) NULL,
+[Valor Desconto Fidelidade] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Descontos Local] (
@@ -2460,7 +2472,27 @@ CREATE TABLE [Descontos Local] (
 [Nº Caixa] int NULL,
 [Loja] int NULL,
 [Valor Desconto] decimal(18,4) NULL,
-[Código Validador] int NULL
+[Código Validador] int NULL,
+[Data Operação] datetime NULL,
+[Operador] varchar(100) NULL,
+[Valor Total] decimal(18,4) NULL,
+[Número Pessoas] int NULL,
+[Período] varchar(100) NULL,
+[Mesa] int NULL,
+[Motivo] varchar(255) NULL,
+[Setor] varchar(100) NULL,
+[Telefone] varchar(20) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] int NULL,
+[Cartão] bit NULL DEFAULT 0,
+[Cupom Fidelidade] varchar(100) NULL,
+[Exportar Live] bit NULL DEFAULT 0,
+[GuidNfe] varchar(50) NULL,
+[GuidVenda] varchar(50) NULL,
+[Fidelidade] bit NULL DEFAULT 0,
+[Validador] varchar(100) NULL,
+[Valor Desconto Combo] decimal(18,4) NULL,
+[Valor Desconto Fidelidade] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Descontos Subgrupos] (
@@ -9300,18 +9332,20 @@ CREATE PROCEDURE [Desconto_Atualiza_Infos]
 @Mesa int = NULL,
 @Operador varchar(255) = NULL,
 @Explique varchar(255) = NULL,
-@Cliente decimal(18,4) = NULL,
-@lojaCliente decimal(18,4) = NULL,
+@Cliente int = NULL,
+@lojaCliente int = NULL,
 @Valor decimal(18,4) = NULL,
-@crtTextoTP varchar(255) = NULL,
+@Validador varchar(255) = NULL,
 @descontoCombo decimal(18,4) = NULL,
 @descontoFidelidade decimal(18,4) = NULL
 AS
-UPDATE [Descontos] SET [Operador] = @Operador WHERE [Mesa] = @Mesa
+-- the discount of the table's closed bill: who gave it and why, the customer, the amount left after the combo and loyalty discounts
+UPDATE [Descontos Local] SET [Operador] = @Operador, [Motivo] = @Explique, [Código Cliente] = @Cliente, [Loja Cliente] = @lojaCliente, [Valor Desconto] = @Valor, [Validador] = @Validador, [Valor Desconto Combo] = @descontoCombo, [Valor Desconto Fidelidade] = @descontoFidelidade
+WHERE [Mesa] = @Mesa AND [Nº Fechamento] IS NULL
 GO
 CREATE PROCEDURE [Desconto_Inserir]
 @Desconto decimal(18,4) = NULL,
-@NumeroCupom decimal(18,4) = NULL,
+@NumeroCupom int = NULL,
 @Operador varchar(255) = NULL,
 @Valor_Total decimal(18,4) = NULL,
 @Número_Pessoas int = NULL,
@@ -9320,22 +9354,22 @@ CREATE PROCEDURE [Desconto_Inserir]
 @Mesa int = NULL,
 @hrOperacao datetime = NULL,
 @Loja int = NULL,
-@Nº_Caixa int = NULL,
-@Caixa decimal(18,4) = NULL,
-@CodigoClienteFidelidade decimal(18,4) = NULL,
+@Data_Caixa datetime = NULL,
+@Caixa int = NULL,
+@CodigoClienteFidelidade int = NULL,
 @vrCartao bit = NULL,
 @TipoDescontoFidelidade varchar(255) = NULL,
 @Setor varchar(255) = NULL,
-@LojaClienteFidelidade decimal(18,4) = NULL,
+@LojaClienteFidelidade int = NULL,
 @CupomFidelidade varchar(255) = NULL,
 @expLive bit = NULL,
-@guidNFE varchar(255) = NULL,
-@NULL varchar(255) = NULL,
-@guidVenda varchar(255) = NULL,
-@NULL2 varchar(255) = NULL,
-@p24 bit = NULL
+@guidNFE varchar(50) = NULL,
+@guidVenda varchar(50) = NULL,
+@Fidelidade bit = NULL
 AS
-INSERT INTO [Descontos] ([Operador], [Valor Total], [Número Pessoas], [Período], [Mesa], [Loja], [Nº Caixa], [Setor]) VALUES (@Operador, @Valor_Total, @Número_Pessoas, @Período, @Mesa, @Loja, @Nº_Caixa, @Setor)
+-- the till's discount on a sale (@Fidelidade 1: its web loyalty part), moved to [Descontos] at the register's closing
+INSERT INTO [Descontos Local] ([Valor Desconto], [Nº Cupom], [Operador], [Valor Total], [Número Pessoas], [Telefone], [Período], [Mesa], [Data Operação], [Loja], [Data Caixa], [Nº Caixa], [Código Cliente], [Cartão], [Motivo], [Setor], [Loja Cliente], [Cupom Fidelidade], [Exportar Live], [GuidNfe], [GuidVenda], [Fidelidade], [Gravar em moviment])
+VALUES (@Desconto, @NumeroCupom, @Operador, @Valor_Total, @Número_Pessoas, @Telefone, @Período, @Mesa, @hrOperacao, @Loja, @Data_Caixa, @Caixa, @CodigoClienteFidelidade, @vrCartao, @TipoDescontoFidelidade, @Setor, @LojaClienteFidelidade, @CupomFidelidade, @expLive, @guidNFE, @guidVenda, @Fidelidade, 1)
 GO
 CREATE PROCEDURE [Desconto_Seleciona_Infos_Conta]
 AS
