@@ -2506,7 +2506,8 @@ CREATE TABLE [Descontos Tipos] (
 [Nome Desconto] varchar(100) NULL,
 [Reais] varchar(100) NULL,
 [Valor Desconto] decimal(18,4) NULL,
-[Operador] varchar(100) NULL
+[Operador] varchar(100) NULL,
+[Data Atualização] datetime NULL
 )
 GO
 CREATE TABLE [Desperdicio] (
@@ -2517,7 +2518,9 @@ CREATE TABLE [Desperdicio] (
 [Operador] varchar(100) NULL,
 [CodigoLoja] int NULL,
 [STATUS] int NULL,
-[DataAtualizacao] datetime NULL
+[DataAtualizacao] datetime NULL,
+[Tela] varchar(100) NULL,
+[NumeroTerminal] int NULL
 )
 GO
 CREATE TABLE [Diferenças de Caixa] (
@@ -2544,12 +2547,17 @@ CREATE TABLE [Divide Cupom] (
 [Código Pagamento] int NULL,
 [Tipo Cartão] int NULL,
 [Tipo Pagamento] int NULL,
+[NFD] varchar(100) NULL,
+[Nome Pagamento] varchar(100) NULL,
+[Valor Acréscimo] decimal(18,4) NULL,
+[Total Conta] decimal(18,4) NULL,
 CONSTRAINT [PK_Divide Cupom] PRIMARY KEY ([Contador])
 )
 GO
 CREATE TABLE [Divide Cupom CPF CNPJ] (
 [Mesa] int NULL,
-[Inteiro] varchar(100) NULL
+[Inteiro] varchar(100) NULL,
+[CPFCNPJ] varchar(20) NULL
 )
 GO
 CREATE TABLE [ECF Aliquotas] (
@@ -9385,17 +9393,24 @@ AS
 DELETE FROM [Descontos Tipos] WHERE [Código Desconto] = @CodigoDesconto
 GO
 CREATE PROCEDURE [Descontos_Tipos_Filtra_Grade_Booleano]
-@p1 bit = NULL,
-@Nullo varchar(255) = NULL
+@Inativo bit = NULL,
+@Todos varchar(255) = NULL
 AS
-SELECT * FROM [Descontos Tipos]
+-- the active/inactive/all criteria of the discount types' search: the types keep no active flag, so each lists them all
+-- unused: @Inativo @Todos (no active flag to filter by)
+SELECT * FROM [Descontos Tipos] ORDER BY [Nome Desconto]
 GO
 CREATE PROCEDURE [Descontos_Tipos_Filtra_Grade_Texto_Numero]
 @Pesquisa varchar(255) = NULL,
-@Nullo varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Texto varchar(255) = NULL,
+@Numero decimal(18,4) = NULL
 AS
+-- @Pesquisa is the search combo's caption: "Código" and "Valor Desconto" match @Numero, "Nome Desconto" the LIKE pattern @Texto
 SELECT * FROM [Descontos Tipos]
+WHERE (@Pesquisa LIKE 'C%digo' AND [Código Desconto] = @Numero)
+OR (@Pesquisa = 'Nome Desconto' AND [Nome Desconto] LIKE @Texto)
+OR (@Pesquisa = 'Valor Desconto' AND [Valor Desconto] = @Numero)
+ORDER BY [Nome Desconto]
 GO
 CREATE PROCEDURE [Descontos_Tipos_Inserir]
 @Nome_Desconto varchar(255) = NULL,
@@ -9405,7 +9420,10 @@ CREATE PROCEDURE [Descontos_Tipos_Inserir]
 @Todos_Subgrupos bit = NULL,
 @Código_Validador int = NULL
 AS
-INSERT INTO [Descontos Tipos] ([Nome Desconto], [Valor Desconto], [Operador], [Reais], [Todos Subgrupos], [Código Validador]) VALUES (@Nome_Desconto, @Valor_Desconto, @Operador, @Reais, @Todos_Subgrupos, @Código_Validador)
+-- the new discount type takes the next code, the key its update and deletion use
+DECLARE @Codigo decimal(18,4)
+SELECT @Codigo = ISNULL(MAX([Código Desconto]), 0) + 1 FROM [Descontos Tipos]
+INSERT INTO [Descontos Tipos] ([Código Desconto], [Nome Desconto], [Valor Desconto], [Operador], [Reais], [Todos Subgrupos], [Código Validador], [Data Atualização]) VALUES (@Codigo, @Nome_Desconto, @Valor_Desconto, @Operador, @Reais, @Todos_Subgrupos, @Código_Validador, GETDATE())
 GO
 CREATE PROCEDURE [Descontos_Tipos_Seleciona_Registro]
 AS
@@ -9419,19 +9437,29 @@ CREATE PROCEDURE [Descontos_Tipos_Update]
 @Codigo decimal(18,4) = NULL,
 @Nome_Desconto varchar(255) = NULL,
 @Valor_Desconto decimal(18,4) = NULL,
-@p4 datetime = NULL,
+@DataAtualizacao datetime = NULL,
 @Operador varchar(255) = NULL,
-@Reais varchar(255) = NULL,
+@Reais bit = NULL,
 @Todos_Subgrupos bit = NULL,
-@Código_Validador int = NULL
+@Código_Validador bit = NULL
 AS
-UPDATE [Descontos Tipos] SET [Nome Desconto] = @Nome_Desconto, [Valor Desconto] = @Valor_Desconto, [Operador] = @Operador, [Reais] = @Reais, [Todos Subgrupos] = @Todos_Subgrupos WHERE [Código Validador] = @Código_Validador
+UPDATE [Descontos Tipos] SET [Nome Desconto] = @Nome_Desconto, [Valor Desconto] = @Valor_Desconto, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Reais] = @Reais, [Todos Subgrupos] = @Todos_Subgrupos, [Código Validador] = @Código_Validador
+WHERE [Código Desconto] = @Codigo
 GO
 CREATE PROCEDURE [Desperdicio_Inserir_Registro]
 @CodigoProduto int = NULL,
-@quantidadeBaixar varchar(255) = NULL
+@Quantidade decimal(18,4) = NULL,
+@CodigoLoja int = NULL,
+@Motivo varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@Tela varchar(100) = NULL,
+@NumeroTerminal int = NULL,
+@Status int = NULL,
+@ObjectId int = NULL
 AS
-INSERT INTO [Desperdicio] ([CodigoProduto]) VALUES (@CodigoProduto)
+-- the wasted quantity of the product, kept for the stock processing to lower
+INSERT INTO [Desperdicio] ([CodigoProduto], [Quantidade], [CodigoLoja], [Motivo], [Operador], [Tela], [NumeroTerminal], [STATUS], [OBJECTID], [DataAtualizacao])
+VALUES (@CodigoProduto, @Quantidade, @CodigoLoja, @Motivo, @Operador, @Tela, @NumeroTerminal, @Status, @ObjectId, GETDATE())
 GO
 CREATE PROCEDURE [Diferencas_Caixa_Inserir]
 @Data_Caixa datetime = NULL,
@@ -9451,43 +9479,47 @@ SELECT * FROM [Divide Cupom]
 GO
 CREATE PROCEDURE [Divide_Cupom_CPF_CNPJ_Deleta]
 @Mesa int = NULL,
-@CPFCNPJ varchar(255) = NULL
+@CPFCNPJ varchar(20) = NULL
 AS
-DELETE FROM [Divide Cupom CPF CNPJ] WHERE [Mesa] = @Mesa
+DELETE FROM [Divide Cupom CPF CNPJ] WHERE [Mesa] = @Mesa AND [CPFCNPJ] = @CPFCNPJ
 GO
 CREATE PROCEDURE [Divide_Cupom_CPF_CNPJ_Insert]
 @Mesa int = NULL,
-@CPFCNPJ varchar(255) = NULL
+@CPFCNPJ varchar(20) = NULL
 AS
-INSERT INTO [Divide Cupom CPF CNPJ] ([Mesa]) VALUES (@Mesa)
+-- the CPF/CNPJ one of the table's split receipts is issued to
+INSERT INTO [Divide Cupom CPF CNPJ] ([Mesa], [CPFCNPJ]) VALUES (@Mesa, @CPFCNPJ)
 GO
 CREATE PROCEDURE [Divide_Cupom_Insert]
 @Mesa int = NULL,
-@Código_Pagamento int = NULL,
+@Nome_Pagamento varchar(100) = NULL,
 @Valor decimal(18,4) = NULL,
-@Cartão decimal(18,4) = NULL,
+@Cartão bit = NULL,
 @Encerrado bit = NULL,
 @Tipo_Cartão int = NULL,
-@Codigo decimal(18,4) = NULL,
+@Código_Pagamento int = NULL,
 @Desconto decimal(18,4) = NULL,
 @GuidVenda varchar(255) = NULL,
 @valorAcrescimo decimal(18,4) = NULL,
 @NsuTef varchar(255) = NULL,
 @totalConta decimal(18,4) = NULL
 AS
-INSERT INTO [Divide Cupom] ([Mesa], [Código Pagamento], [Valor], [Cartão], [Encerrado], [Tipo Cartão], [Desconto], [GuidVenda], [NsuTef]) VALUES (@Mesa, @Código_Pagamento, @Valor, @Cartão, @Encerrado, @Tipo_Cartão, @Desconto, @GuidVenda, @NsuTef)
+-- one payment of the table's bill split into several receipts
+INSERT INTO [Divide Cupom] ([Mesa], [Nome Pagamento], [Valor], [Cartão], [Encerrado], [Tipo Cartão], [Código Pagamento], [Desconto], [GuidVenda], [Valor Acréscimo], [NsuTef], [Total Conta])
+VALUES (@Mesa, @Nome_Pagamento, @Valor, @Cartão, @Encerrado, @Tipo_Cartão, @Código_Pagamento, @Desconto, @GuidVenda, @valorAcrescimo, @NsuTef, @totalConta)
 GO
 CREATE PROCEDURE [Divide_Cupom_NFD_Deleta]
 @Mesa int = NULL,
-@NFD varchar(255) = NULL
+@NFD varchar(100) = NULL
 AS
-DELETE FROM [Divide Cupom] WHERE [Mesa] = @Mesa
+DELETE FROM [Divide Cupom] WHERE [Mesa] = @Mesa AND [NFD] = @NFD
 GO
 CREATE PROCEDURE [Divide_Cupom_NFD_Insert]
 @Mesa int = NULL,
-@NFD varchar(255) = NULL
+@NFD varchar(100) = NULL
 AS
-INSERT INTO [Divide Cupom] ([Mesa]) VALUES (@Mesa)
+-- the invoice (NFD) one of the table's split receipts is issued as
+INSERT INTO [Divide Cupom] ([Mesa], [NFD]) VALUES (@Mesa, @NFD)
 GO
 CREATE PROCEDURE [Divide_Cupom_Update_Encerrado]
 @Mesa int = NULL,
