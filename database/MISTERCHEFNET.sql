@@ -2895,10 +2895,11 @@ CREATE TABLE [ECFs] (
 [Numero ECF] int NULL,
 [modelo ecf] varchar(100) NULL,
 [marca ecf] varchar(100) NULL,
-[tipo ecf] int NULL,
-[versao do sb] int NULL,
+[tipo ecf] varchar(20) NULL,
+[versao do sb] varchar(20) NULL,
 [l] varchar(100) NULL,
-[Simbolo Referente] varchar(100) NULL
+[Simbolo Referente] varchar(100) NULL,
+[CNIEE] varchar(20) NULL
 )
 GO
 CREATE TABLE [ECFs em Uso] (
@@ -9744,30 +9745,34 @@ GO
 CREATE PROCEDURE [ECFs_Insert]
 @Numero_ECF int = NULL,
 @SERIE_ECF varchar(255) = NULL,
-@CaixaNumero decimal(18,4) = NULL,
+@CaixaNumero int = NULL,
 @ConfigCNPJ varchar(255) = NULL,
 @modelo_ecf varchar(255) = NULL,
 @marca_ecf varchar(255) = NULL,
-@tipo_ecf int = NULL,
-@VersaoSBEcf varchar(255) = NULL,
-@Data_Hora_Estoque datetime = NULL,
+@tipo_ecf varchar(20) = NULL,
+@VersaoSBEcf varchar(20) = NULL,
+@DataHoraInstalacaoSB datetime = NULL,
 @ConfigIE varchar(255) = NULL,
-@cnieeEcf varchar(255) = NULL
+@cnieeEcf varchar(20) = NULL
 AS
-INSERT INTO [ECFs] ([Numero ECF], [SERIE ECF], [modelo ecf], [marca ecf], [tipo ecf], [Data/Hora Estoque]) VALUES (@Numero_ECF, @SERIE_ECF, @modelo_ecf, @marca_ecf, @tipo_ecf, @Data_Hora_Estoque)
+-- the fiscal printer the till uses, with the store's CNPJ and IE and its basic software's version and installation time
+INSERT INTO [ECFs] ([Numero ECF], [SERIE ECF], [Nº Caixa], [Cnpj], [modelo ecf], [marca ecf], [tipo ecf], [versao do sb], [DATA/HORA INSTALACAO SB], [IE], [CNIEE])
+VALUES (@Numero_ECF, @SERIE_ECF, @CaixaNumero, @ConfigCNPJ, @modelo_ecf, @marca_ecf, @tipo_ecf, @VersaoSBEcf, @DataHoraInstalacaoSB, @ConfigIE, @cnieeEcf)
 GO
 CREATE PROCEDURE [ECFs_Update]
 @Numero_ECF int = NULL,
 @SERIE_ECF varchar(255) = NULL,
-@CaixaNumero decimal(18,4) = NULL,
+@CaixaNumero int = NULL,
 @ConfigCNPJ varchar(255) = NULL,
 @modelo_ecf varchar(255) = NULL,
 @marca_ecf varchar(255) = NULL,
-@tipo_ecf int = NULL,
-@VersaoSBEcf varchar(255) = NULL,
-@Data_Hora_Estoque datetime = NULL
+@tipo_ecf varchar(20) = NULL,
+@VersaoSBEcf varchar(20) = NULL,
+@DataHoraInstalacaoSB datetime = NULL,
+@ConfigIE varchar(255) = NULL
 AS
-UPDATE [ECFs] SET [SERIE ECF] = @SERIE_ECF, [modelo ecf] = @modelo_ecf, [marca ecf] = @marca_ecf, [tipo ecf] = @tipo_ecf, [Data/Hora Estoque] = @Data_Hora_Estoque WHERE [Numero ECF] = @Numero_ECF
+UPDATE [ECFs] SET [Numero ECF] = @Numero_ECF, [Nº Caixa] = @CaixaNumero, [Cnpj] = @ConfigCNPJ, [modelo ecf] = @modelo_ecf, [marca ecf] = @marca_ecf, [tipo ecf] = @tipo_ecf, [versao do sb] = @VersaoSBEcf, [DATA/HORA INSTALACAO SB] = @DataHoraInstalacaoSB, [IE] = @ConfigIE
+WHERE [SERIE ECF] = @SERIE_ECF
 GO
 CREATE PROCEDURE [Entrega_Consulta_Status_PedidoOnline]
 @CodigoIntegracao int = NULL,
@@ -9866,18 +9871,21 @@ AS
 UPDATE [Estoque Cadastro] SET [Nome Estoque] = @NomeEstoque, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Baixa_Estoque]
-@COD_PROD varchar(255) = NULL,
-@p2 decimal(18,4) = NULL,
+@Produto float = NULL,
+@Quantidade decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the sold (or lent) quantity leaves the product's stock in the store
+UPDATE [Estoque] SET [Quantidade Estoque] = ISNULL([Quantidade Estoque], 0) - @Quantidade WHERE [Código Produto] = @Produto AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Baixa_Estoque_Auxiliar]
-@Produto varchar(255) = NULL,
+@Produto float = NULL,
 @Quantidade decimal(18,4) = NULL,
-@Auxiliar decimal(18,4) = NULL
+@Auxiliar decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque]
+-- the sold quantity leaves the auxiliary stock (@Auxiliar) the terminal sells from
+UPDATE [Estoque Auxiliar] SET [Quantidade Estoque] = ISNULL([Quantidade Estoque], 0) - @Quantidade WHERE [Código Produto] = @Produto AND [Código Estoque] = @Auxiliar AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Inserir_Registro_01_30]
 @Código int = NULL,
@@ -10255,11 +10263,12 @@ AS
 SELECT * FROM [Estoque]
 GO
 CREATE PROCEDURE [EstoqueAcrescentaCompra]
-@Contador int = NULL,
-@CONTADOR2 varchar(255) = NULL,
+@CodigoProduto float = NULL,
+@Loja int = NULL,
 @Quantidade decimal(18,4) = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Contador IS NULL OR [Contador] = @Contador)
+-- a purchase's delivered quantity enters the store's stock (a negative one, from a removed order, leaves it)
+UPDATE [Estoque] SET [Quantidade Estoque] = ISNULL([Quantidade Estoque], 0) + @Quantidade WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [EstoqueAuxiliar_Cria]
 @Código_Produto float = NULL,
@@ -10267,28 +10276,36 @@ CREATE PROCEDURE [EstoqueAuxiliar_Cria]
 @Código_Estoque decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque Auxiliar] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto) AND (@Código_Estoque IS NULL OR [Código Estoque] = @Código_Estoque) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the product enters the auxiliary stock it is transferred to with the transferred quantity
+INSERT INTO [Estoque Auxiliar] ([Código Produto], [Nome Produto], [Quantidade Estoque], [Código Estoque], [Loja], [Data Atualização])
+SELECT @Código_Produto, (SELECT TOP 1 [Nome Produto] FROM [Estoque] WHERE [Código Produto] = @Código_Produto AND [Loja] = @Loja), @Quantidade_Transferência, @Código_Estoque, @Loja, GETDATE()
 GO
 CREATE PROCEDURE [EstoqueFornecedor_Delete]
 @CodigoProduto int = NULL,
 @Loja int = NULL,
-@gcFornecedores varchar(255) = NULL,
-@gcFornecedores2 varchar(255) = NULL
+@CodigoFornecedor int = NULL,
+@CodigoReferencia varchar(100) = NULL
 AS
-DELETE FROM [Estoque] WHERE [CodigoProduto] = @CodigoProduto AND [Loja] = @Loja
+-- one supplier reference of the product in the store
+DELETE FROM [EstoqueFornecedores] WHERE [CodigoProduto_FK] = @CodigoProduto AND [CodigoLoja_FK] = @Loja AND [CodigoFornecedor_FK] = @CodigoFornecedor AND [CodigoReferencia] = @CodigoReferencia
 GO
 CREATE PROCEDURE [EstoqueFornecedor_Insert]
 @CodigoProduto int = NULL,
 @Loja int = NULL,
-@Fornecedor varchar(255) = NULL,
+@Fornecedor int = NULL,
 @Código_Referência varchar(255) = NULL
 AS
-INSERT INTO [Estoque] ([CodigoProduto], [Loja], [Fornecedor], [Código Referência]) VALUES (@CodigoProduto, @Loja, @Fornecedor, @Código_Referência)
+-- the supplier's reference (its own code) for the product in the store
+INSERT INTO [EstoqueFornecedores] ([CodigoProduto_FK], [CodigoLoja_FK], [CodigoFornecedor_FK], [CodigoReferencia]) VALUES (@CodigoProduto, @Loja, @Fornecedor, @Código_Referência)
 GO
 CREATE PROCEDURE [EstoqueFornecedor_Select]
-@CodigoProduto int = NULL
+@CodigoProduto int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@CodigoProduto IS NULL OR [CodigoProduto] = @CodigoProduto)
+-- the product's supplier references in the store, as the product register's grid shows them
+SELECT EF.[CodigoFornecedor_FK] AS [Código do Fornecedor], F.[Nome Fornecedor] AS [Nome do Fornecedor], EF.[CodigoReferencia] AS [Código de Referência]
+FROM [EstoqueFornecedores] EF LEFT JOIN [Fornecedores] F ON F.[Código Fornecedor] = EF.[CodigoFornecedor_FK]
+WHERE EF.[CodigoProduto_FK] = @CodigoProduto AND EF.[CodigoLoja_FK] = @Loja
 GO
 CREATE PROCEDURE [EstoqueSelectProduto]
 @Codigo_Produto_1 int = NULL,
