@@ -10032,6 +10032,8 @@ CREATE PROCEDURE [Estoque_Seleciona_Compos_Produto]
 @Loja int = NULL,
 @Estoque_OnLine bit = NULL
 AS
+-- the components of the composed product, each with its quantity per unit sold
+-- unused: @Estoque_OnLine (the composed product's own online-stock flag; its components are deducted either way)
 SELECT [Código Composição], [Quantidade] FROM [Composições] WHERE [Código Composto] = @ProdutoNivel_1 AND [LOJA] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Carrega_Grade]
@@ -10256,15 +10258,19 @@ WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Verifica_Auxiliar]
 @Terminal int = NULL,
-@Local_Produção varchar(255) = NULL
+@Local_Produção varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque]
+-- the auxiliary stock the terminal's production point sells from (none: the main stock)
+SELECT [Código Estoque] FROM [Estoque Terminais] WHERE [Terminal] = @Terminal AND [Local Produção] = @Local_Produção AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Verifica_Auxiliar_Produto]
-@Produto varchar(255) = NULL,
-@Auxiliar varchar(255) = NULL
+@Produto float = NULL,
+@Auxiliar decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque]
+-- the product's quantity in the auxiliary stock (no row: the product is not held there)
+SELECT [Quantidade Estoque] FROM [Estoque Auxiliar] WHERE [Código Produto] = @Produto AND [Código Estoque] = @Auxiliar AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [EstoqueAcrescentaCompra]
 @CodigoProduto float = NULL,
