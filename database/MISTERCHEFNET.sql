@@ -2210,7 +2210,8 @@ CREATE TABLE [Contas Fechadas] (
 [Loja Cliente] int NULL,
 [Validador Desconto] varchar(100) NULL,
 [Taxa Entrega] decimal(18,4) NULL,
-[ValorDescontoFidelidade] decimal(18,4) NULL
+[ValorDescontoFidelidade] decimal(18,4) NULL,
+[Imprimir] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Contas Financeiras] (
@@ -10349,8 +10350,9 @@ CREATE PROCEDURE [Fechamento_Caixa_Inserir]
 @Importado bit = NULL,
 @Finalizado bit = NULL
 AS
--- unused: @SaldoAbertura @SaldoFechamento @p12 @p13 (the closing row has no balance columns; the two are sent as 0)
-INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Nº Fechamento], [Valor Total], [Loja], [Data Movimento], [Importado], [Finalizado]) VALUES (@Caixa, @Abertura, @Operador_Abertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @Contador, @vlrTotal, @Loja, @Movimento, @Importado, @Finalizado)
+-- the register's closing row; @Contador is the closing's number
+INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Saldo Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Saldo Fechamento], [Nº Fechamento], [Valor Total], [Acumulador Cortesia], [Acumulador Pendura], [Loja], [Data Movimento], [Importado], [Finalizado])
+VALUES (@Caixa, @Abertura, @Operador_Abertura, @SaldoAbertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @SaldoFechamento, @Contador, @vlrTotal, @AcumuladorCortesia, @AcumuladorPendura, @Loja, @Movimento, @Importado, @Finalizado)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir_Abertura]
 @Fechamento datetime = NULL,
@@ -10435,20 +10437,26 @@ CREATE PROCEDURE [Fechamento_Conta_Mesa_Cartao]
 @Valor_Taxa_Entrega decimal(18,4) = NULL,
 @Valor_Desconto_Fidelidade decimal(18,4) = NULL
 AS
-INSERT INTO [Contas Fechadas] ([Nº Cupom], [Mesa], [Operador], [Período], [Nº Pessoas], [Valor Desconto], [Sem Serviço], [Numero Sequencia], [Operador Desconto], [Motivo Desconto], [Código Cliente], [Loja Cliente], [Nº Cupom Central], [Validador Desconto], [ValorDescontoCombo], [Taxa Entrega], [ValorDescontoFidelidade], [Data/Hora Fechamento]) VALUES (@Nº_Cupom_1, @Mesa_2, @Operador_3, @Período_4, @Nº_Pessoas_6, @Valor_Desconto_7, @Sem_Serviço_8, @Numero_Sequencia_9, @Operador_Desconto_10, @Motivo_Desconto_11, @Cliente_Desconto_12, @Loja_Cliente_13, @Nº_Cupom_Central_14, @Validador_Desconto_15, @Valor_Desconto_Combo, @Valor_Taxa_Entrega, @Valor_Desconto_Fidelidade, GETDATE())
+-- the table's (or card's) closed bill; @Imprimir: the bill is printed
+INSERT INTO [Contas Fechadas] ([Nº Cupom], [Mesa], [Operador], [Período], [Nº Pessoas], [Valor Desconto], [Sem Serviço], [Numero Sequencia], [Operador Desconto], [Motivo Desconto], [Código Cliente], [Loja Cliente], [Nº Cupom Central], [Validador Desconto], [ValorDescontoCombo], [Taxa Entrega], [ValorDescontoFidelidade], [Imprimir], [Data/Hora Fechamento]) VALUES (@Nº_Cupom_1, @Mesa_2, @Operador_3, @Período_4, @Nº_Pessoas_6, @Valor_Desconto_7, @Sem_Serviço_8, @Numero_Sequencia_9, @Operador_Desconto_10, @Motivo_Desconto_11, @Cliente_Desconto_12, @Loja_Cliente_13, @Nº_Cupom_Central_14, @Validador_Desconto_15, @Valor_Desconto_Combo, @Valor_Taxa_Entrega, @Valor_Desconto_Fidelidade, @Imprimir, GETDATE())
 GO
 CREATE PROCEDURE [Fechamento_Conta_Mudar_Operador]
 @Mesa int = NULL,
-@Operador_Fechamento varchar(255) = NULL
+@Operador_Fechamento int = NULL
 AS
-SELECT * FROM [Fechamento de Caixa] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa)
+-- the bill is closed to the waiter who closes it: the table's items become that waiter's
+UPDATE [Movimentação] SET [Garçom] = @Operador_Fechamento WHERE [MESA] = @Mesa
 GO
 CREATE PROCEDURE [Fechamento_Conta_Seleciona_Atendentes]
 @Mesa int = NULL,
 @Config_Conta_Exibir_Todos_Atendentes_NaConta bit = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Fechamento de Caixa] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the waiters the bill names: all who launched the table's items, or only the first of them
+IF @Config_Conta_Exibir_Todos_Atendentes_NaConta = 1
+SELECT DISTINCT F.[Nome Funcionário] FROM [Movimentação] M INNER JOIN [Funcionários] F ON F.[Código Funcionário] = M.[Garçom] AND F.[Loja] = @Loja WHERE M.[MESA] = @Mesa
+ELSE
+SELECT TOP 1 F.[Nome Funcionário] FROM [Movimentação] M INNER JOIN [Funcionários] F ON F.[Código Funcionário] = M.[Garçom] AND F.[Loja] = @Loja WHERE M.[MESA] = @Mesa ORDER BY M.[Contador Unico]
 GO
 CREATE PROCEDURE [Fechamento_Conta_Seleciona_Infos]
 @Mesa int = NULL
