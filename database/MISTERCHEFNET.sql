@@ -1136,6 +1136,11 @@ CREATE TABLE [Conciliação de Caixa] (
 [Credor] varchar(100) NULL,
 [Plano Contas 1] varchar(100) NULL,
 [Plano Contas 2] varchar(100) NULL,
+[Cartão] bit NULL DEFAULT 0,
+[Ticket] bit NULL DEFAULT 0,
+[Local] bit NULL DEFAULT 0,
+[Agência] varchar(100) NULL,
+[Cancelamento Pedido Venda] bit NULL DEFAULT 0,
 CONSTRAINT [PK_Conciliação de Caixa] PRIMARY KEY ([Controle])
 )
 GO
@@ -10476,32 +10481,29 @@ GO
 CREATE PROCEDURE [Fechamento_Inserir_Conciliacao]
 @Data_Hora_Abertura datetime = NULL,
 @Nº_Caixa int = NULL,
-@Operador varchar(255) = NULL,
-@codigoPedidoVenda varchar(255) = NULL,
-@Tipo_Pagamento bit = NULL,
+@Operador_Abertura varchar(255) = NULL,
+@Tipo_Pagamento varchar(255) = NULL,
 @Valor_Apurado decimal(18,4) = NULL,
 @Loja int = NULL,
 @ValorBD decimal(18,4) = NULL,
-@ContaDeposito decimal(18,4) = NULL,
-@p10 varchar(255) = NULL,
-@DateInterval datetime = NULL,
+@ContaDeposito int = NULL,
+@DataVencimento datetime = NULL,
 @Cartao bit = NULL,
 @Ticket bit = NULL,
-@DataAbertura datetime = NULL,
-@p15 bit = NULL,
-@p16 bit = NULL,
 @OpFechamento varchar(255) = NULL,
 @Data_Hora_Fechamento datetime = NULL,
 @Período varchar(255) = NULL,
 @Conciliado bit = NULL,
 @Local bit = NULL,
-@Fechamento decimal(18,4) = NULL,
-@Operador2 varchar(255) = NULL,
+@Fechamento int = NULL,
+@Operador varchar(255) = NULL,
 @Credor varchar(255) = NULL,
 @Agencia varchar(255) = NULL,
 @cancelamentoPedidoVenda bit = NULL
 AS
-INSERT INTO [Fechamento de Caixa] ([Data/Hora Abertura], [Nº Caixa], [Operador], [Tipo Pagamento], [Valor Apurado], [Loja], [Data/Hora Fechamento], [Período], [Credor]) VALUES (@Data_Hora_Abertura, @Nº_Caixa, @Operador, @Tipo_Pagamento, @Valor_Apurado, @Loja, @Data_Hora_Fechamento, @Período, @Credor)
+-- one payment type of the register's closing to reconcile: the amount counted and the one the sales add up to, its deposit account and due date
+INSERT INTO [Conciliação de Caixa] ([Data/Hora Abertura], [Nº Caixa], [Operador Abertura], [Tipo Pagamento], [Valor Apurado], [Valor Apurado Original], [Loja], [Valor Banco Dados], [Código Conta], [Data Vencimento], [Cartão], [Ticket], [Operador Fechamento], [Data/Hora Fechamento], [Período], [Conciliado], [Local], [Nº Fechamento], [Operador], [Credor], [Agência], [Cancelamento Pedido Venda])
+VALUES (@Data_Hora_Abertura, @Nº_Caixa, @Operador_Abertura, @Tipo_Pagamento, @Valor_Apurado, @Valor_Apurado, @Loja, @ValorBD, @ContaDeposito, @DataVencimento, @Cartao, @Ticket, @OpFechamento, @Data_Hora_Fechamento, @Período, @Conciliado, @Local, @Fechamento, @Operador, @Credor, @Agencia, @cancelamentoPedidoVenda)
 GO
 CREATE PROCEDURE [Fechamento_Seleciona_NºAtual]
 @Caixa int = NULL
