@@ -3369,7 +3369,8 @@ CREATE TABLE [Fechamentos Recebidos] (
 [Loja] int NULL,
 [Data Caixa] datetime NULL,
 [Nº Fechamento 2] int NULL,
-[Período] varchar(100) NULL
+[Período] varchar(100) NULL,
+[Tabela] varchar(100) NULL
 )
 GO
 CREATE TABLE [FidelidadeMensagemSaldo] (
@@ -10512,21 +10513,23 @@ AS
 SELECT ISNULL(MAX([Nº Fechamento]), 0) AS [Nº Fechamento Atual] FROM [Abertura Caixa] WHERE [Nº Caixa] = @Caixa
 GO
 CREATE PROCEDURE [Fechamentos_Recebidos_Select]
-@Arquivo decimal(18,4) = NULL,
-@Arquivo2 decimal(18,4) = NULL,
-@Arquivo3 decimal(18,4) = NULL,
-@Arquivo4 decimal(18,4) = NULL,
-@Tabela varchar(255) = NULL,
-@Arquivo5 varchar(255) = NULL
+@Fechamento int = NULL,
+@Loja int = NULL,
+@Periodo varchar(100) = NULL,
+@Caixa int = NULL,
+@Tabela varchar(100) = NULL,
+@DataCaixa datetime = NULL
 AS
-SELECT * FROM [Fechamentos Recebidos]
+-- the received closing named by a closing file (LJ<store>CX<register>DT<day>No<closing>Per<period>), for the table it fills
+SELECT [Nº Fechamento] FROM [Fechamentos Recebidos] WHERE [Nº Fechamento] = @Fechamento AND [Loja] = @Loja AND [Período] = @Periodo AND [Nº Caixa] = @Caixa AND [Tabela] = @Tabela AND [Data Caixa] = @DataCaixa
 GO
 CREATE PROCEDURE [Fidelidade_Update_Cliente_Produto]
-@Mesa decimal(18,4) = NULL,
-@Cliente varchar(255) = NULL,
-@Loja_Cliente decimal(18,4) = NULL
+@Mesa int = NULL,
+@Cliente int = NULL,
+@Loja_Cliente int = NULL
 AS
-UPDATE [Produto] SET [Cliente] = @Cliente WHERE [Loja Cliente] = @Loja_Cliente
+-- the table's items are credited to the loyalty customer paying it
+UPDATE [Movimentação] SET [Código Cliente] = @Cliente, [Loja Cliente] = @Loja_Cliente WHERE [MESA] = @Mesa
 GO
 CREATE PROCEDURE [FluxoCaixa_Delete]
 AS
