@@ -3412,7 +3412,18 @@ CREATE TABLE [Folha_Inventario] (
 [inventariado] bit NULL DEFAULT 0,
 [Código Produto] float NULL,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[preco] decimal(18,4) NULL,
+[preco_medio] decimal(18,4) NULL,
+[saldo_inicial] decimal(18,4) NULL,
+[venda] decimal(18,4) NULL,
+[entrada] decimal(18,4) NULL,
+[saida_almoxarifado] decimal(18,4) NULL,
+[desperdicio] decimal(18,4) NULL,
+[saida_transferencia_loja] decimal(18,4) NULL,
+[entrada_transferencia_loja] decimal(18,4) NULL,
+[inventario] decimal(18,4) NULL,
+[data_atualizacao] datetime NULL
 )
 GO
 CREATE TABLE [folha_Inventario_Local] (
@@ -10537,12 +10548,34 @@ DELETE FROM [Fluxo de Caixa]
 GO
 CREATE PROCEDURE [Folha_Inventario_filtra_relatorio]
 @DataInicio datetime = NULL,
-@DataFim varchar(255) = NULL,
+@DataFim datetime = NULL,
 @loja int = NULL,
 @PrecoMedio bit = NULL,
 @Detalhe_Data bit = NULL
 AS
-SELECT * FROM [Folha_Inventario] WHERE (@loja IS NULL OR [loja] = @loja) AND [data] BETWEEN @DataInicio AND @DataFim
+-- the store's inventory sheet from @DataInicio to @DataFim: per product (or per product and day, @Detalhe_Data 1) the opening balance,
+-- the movements, the count, the expected final stock, the count's adjustment and their cost at the average (@PrecoMedio 1) or last price
+SELECT T.[data], T.[data_final], T.[Código Loja], L.[NOME LOJA] AS [Nome Loja], L.[Cidade], L.[Estado], T.[Código Produto], E.[Nome Produto], E.[Grupo], E.[Subgrupo], E.[Unidade], E.[Fornecedor],
+T.[saldo_inicial], T.[entrada], T.[venda], T.[saida_almoxarifado], T.[desperdicio], T.[saida_transferencia_loja], T.[entrada_transferencia_loja], T.[inventario],
+T.[saldo_inicial] + T.[entrada] + T.[entrada_transferencia_loja] - T.[venda] - T.[saida_almoxarifado] - T.[desperdicio] - T.[saida_transferencia_loja] AS [estoque_final],
+CASE WHEN T.[inventariado] = 1 THEN T.[inventario] - (T.[saldo_inicial] + T.[entrada] + T.[entrada_transferencia_loja] - T.[venda] - T.[saida_almoxarifado] - T.[desperdicio] - T.[saida_transferencia_loja]) ELSE 0 END AS [ajuste],
+(T.[saldo_inicial] + T.[entrada] + T.[entrada_transferencia_loja] - T.[venda] - T.[saida_almoxarifado] - T.[desperdicio] - T.[saida_transferencia_loja]) * CASE WHEN @PrecoMedio = 1 THEN T.[preco_medio] ELSE T.[preco] END AS [custo],
+CASE WHEN T.[inventariado] = 1 THEN T.[inventario] - (T.[saldo_inicial] + T.[entrada] + T.[entrada_transferencia_loja] - T.[venda] - T.[saida_almoxarifado] - T.[desperdicio] - T.[saida_transferencia_loja]) ELSE 0 END * CASE WHEN @PrecoMedio = 1 THEN T.[preco_medio] ELSE T.[preco] END AS [custo_desvio],
+CAST(0 AS bit) AS [Marcar]
+FROM (
+SELECT MIN(F.[data]) AS [data], MAX(F.[data]) AS [data_final], F.[loja] AS [Código Loja], F.[Código Produto],
+SUM(CASE WHEN @Detalhe_Data = 1 OR F.[data] = (SELECT MIN(X.[data]) FROM [Folha_Inventario] X WHERE X.[Código Produto] = F.[Código Produto] AND X.[loja] = F.[loja] AND X.[data] BETWEEN @DataInicio AND @DataFim) THEN ISNULL(F.[saldo_inicial], 0) ELSE 0 END) AS [saldo_inicial],
+SUM(ISNULL(F.[entrada], 0)) AS [entrada], SUM(ISNULL(F.[venda], 0)) AS [venda], SUM(ISNULL(F.[saida_almoxarifado], 0)) AS [saida_almoxarifado], SUM(ISNULL(F.[desperdicio], 0)) AS [desperdicio],
+SUM(ISNULL(F.[saida_transferencia_loja], 0)) AS [saida_transferencia_loja], SUM(ISNULL(F.[entrada_transferencia_loja], 0)) AS [entrada_transferencia_loja],
+SUM(ISNULL(F.[inventario], 0)) AS [inventario], MAX(CASE WHEN F.[inventariado] = 1 THEN 1 ELSE 0 END) AS [inventariado],
+MAX(ISNULL(F.[preco], 0)) AS [preco], AVG(ISNULL(F.[preco_medio], 0)) AS [preco_medio]
+FROM [Folha_Inventario] F
+WHERE F.[loja] = @loja AND F.[data] BETWEEN @DataInicio AND @DataFim
+GROUP BY F.[loja], F.[Código Produto], CASE WHEN @Detalhe_Data = 1 THEN F.[data] END
+) T
+LEFT JOIN [Lojas] L ON L.[Código Loja] = T.[Código Loja]
+LEFT JOIN [Estoque] E ON E.[Código Produto] = T.[Código Produto] AND E.[Loja] = T.[Código Loja]
+ORDER BY E.[Nome Produto], T.[data]
 GO
 CREATE PROCEDURE [Folha_Inventario_Insert_Registro]
 @data datetime = NULL,
@@ -10560,7 +10593,9 @@ CREATE PROCEDURE [Folha_Inventario_Insert_Registro]
 @Inventario decimal(18,4) = NULL,
 @inventariado bit = NULL
 AS
-INSERT INTO [Folha_Inventario] ([data], [Código Produto], [loja], [inventariado]) VALUES (@data, @Código_Produto, @loja, @inventariado)
+-- the product's inventory sheet line of the day in the store: opening balance, prices and the day's movements
+INSERT INTO [Folha_Inventario] ([data], [Código Produto], [codigo_produto], [loja], [preco], [preco_medio], [saldo_inicial], [venda], [entrada], [saida_almoxarifado], [desperdicio], [saida_transferencia_loja], [entrada_transferencia_loja], [inventario], [inventariado], [data_atualizacao])
+VALUES (@data, @Código_Produto, @Código_Produto, @loja, @preco, @preco_medio, @SaldoInicial, @venda, @entrada, @saida_almoxarifado, @Desperdicio, @saida_transf_loja, @entrada_transf_loja, @Inventario, @inventariado, GETDATE())
 GO
 CREATE PROCEDURE [Folha_Inventario_Insert_Registro_GERAL]
 @data datetime = NULL,
@@ -10589,9 +10624,11 @@ CREATE PROCEDURE [Folha_Inventario_update_desperdicio]
 @Código_Produto float = NULL,
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
-@vbNewLine datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the wasted quantity adds to the product's inventory sheet line of the day
+UPDATE [Folha_Inventario] SET [desperdicio] = ISNULL([desperdicio], 0) + @Qtde, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_update_entrada]
 @data datetime = NULL,
@@ -10599,54 +10636,66 @@ CREATE PROCEDURE [Folha_Inventario_update_entrada]
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
 @Custo_UN decimal(18,4) = NULL,
-@vbNewLine datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the purchased quantity, at its unit cost adds to the product's inventory sheet line of the day
+UPDATE [Folha_Inventario] SET [entrada] = ISNULL([entrada], 0) + @Qtde, [preco] = @Custo_UN, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_update_entrada_transferencia_loja]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
-@vbNewLine datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the quantity transferred in from another store adds to the product's inventory sheet line of the day
+UPDATE [Folha_Inventario] SET [entrada_transferencia_loja] = ISNULL([entrada_transferencia_loja], 0) + @Qtde, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_update_inventario]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
-@vbNewLine datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the counted quantity of the product on the day: the line is inventoried
+UPDATE [Folha_Inventario] SET [inventario] = @Qtde, [inventariado] = 1, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_update_saida_almoxarifado]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
-@vbNewLine datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the quantity issued by the warehouse adds to the product's inventory sheet line of the day
+UPDATE [Folha_Inventario] SET [saida_almoxarifado] = ISNULL([saida_almoxarifado], 0) + @Qtde, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_update_saida_transferencia_loja]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
-@vbNewLine datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the quantity transferred out to another store adds to the product's inventory sheet line of the day
+UPDATE [Folha_Inventario] SET [saida_transferencia_loja] = ISNULL([saida_transferencia_loja], 0) + @Qtde, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_update_venda]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
-@vbCrLf datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the sold quantity adds to the product's inventory sheet line of the day
+UPDATE [Folha_Inventario] SET [venda] = ISNULL([venda], 0) + @Qtde, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Carrega_Grade]
 @Loja int = NULL
