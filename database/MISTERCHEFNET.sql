@@ -11206,9 +11206,10 @@ AS
 SELECT * FROM [Combo]
 GO
 CREATE PROCEDURE [GetCombosItensPorCombo]
-@p1 varchar(255) = NULL
+@NumeroLoja int = NULL
 AS
-SELECT * FROM [Combo]
+-- the store's combos, each with the number of items it takes in all its subgroups
+SELECT [CODIGOCOMBO] AS [CodigoCombo], SUM(ISNULL([QuantidadeItens], 0)) AS [QtdeItens] FROM [ComboSubgrupo] WHERE [CODIGOLOJA] = @NumeroLoja GROUP BY [CODIGOCOMBO]
 GO
 CREATE PROCEDURE [getCombosSubgrupo]
 @p1 varchar(255) = NULL
@@ -11216,22 +11217,32 @@ AS
 SELECT * FROM [Combo]
 GO
 CREATE PROCEDURE [GetProdutosAdicionais]
-@p1 decimal(18,4) = NULL,
-@Contador decimal(18,4) = NULL,
-@IsAdcional bit = NULL
+@Mesa int = NULL,
+@Contador int = NULL,
+@IsAdcional bit = NULL,
+@IsFracionado bit = NULL
 AS
-SELECT * FROM [Produto]
+-- the table's item line @Contador being cancelled, with its add-ons (@IsAdcional 1) and the other parts of its fraction (@IsFracionado 1)
+SELECT M.* FROM [Movimentação] M
+WHERE M.[MESA] = @Mesa
+AND (M.[Contador Inteiros] = @Contador
+OR (@IsFracionado = 1 AND M.[id_fracao] IS NOT NULL AND M.[id_fracao] = (SELECT MAX(F.[id_fracao]) FROM [Movimentação] F WHERE F.[MESA] = @Mesa AND F.[Contador Inteiros] = @Contador)))
+AND (@IsAdcional = 1 OR ISNULL(M.[Adicional], 0) = 0)
+ORDER BY M.[Contador Inteiros], M.[Contador Unico]
 GO
 CREATE PROCEDURE [GetProdutosHappyHour]
-@p1 decimal(18,4) = NULL
+@Mesa int = NULL,
+@Contador int = NULL
 AS
-SELECT * FROM [Produto]
+-- the table's happy-hour item line @Contador being cancelled (the item and the one it gives)
+SELECT * FROM [Movimentação] WHERE [MESA] = @Mesa AND [Contador Inteiros] = @Contador ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [GetRecebimentoDebitoAutomatico]
-@p1 varchar(255) = NULL,
-@p2 varchar(255) = NULL
+@NumeroDocumento int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Recebimentos]
+-- the receipt an automatic debit's return file pays, by its document number
+SELECT * FROM [Recebimentos] WHERE [NumeroDocumentoDebitoAutomatico] = @NumeroDocumento AND [Loja] = @Loja AND ISNULL([DebitoAutomaticoCancelado], 0) = 0
 GO
 CREATE PROCEDURE [Giro_Mesas_Inserir]
 @Código_Loja int = NULL,
@@ -15020,6 +15031,8 @@ CREATE PROCEDURE [FuncionariosAcessoSelect]
 @Loja int = NULL,
 @Modulo varchar(50) = NULL
 AS
+-- the operator's (or its profile's) rights on the screen in the store
+-- unused: @Modulo (the mode the program runs in, PDV, NFCe, SAT...; a screen's rights are the same in every mode)
 SELECT * FROM [Funcionários Acesso] WHERE [Código Funcionário] = @Codigo AND (@Tela IS NULL OR @Tela = '' OR [Tela] = @Tela) AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Numero_Cupom_Gera_Sequencial]
