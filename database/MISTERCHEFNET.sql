@@ -3676,7 +3676,12 @@ CREATE TABLE [Giro de Mesas] (
 [Faturamento] varchar(100) NULL,
 [Data Caixa] datetime NULL,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Período] varchar(100) NULL,
+[Nº Caixa] int NULL,
+[Nº Cupom] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
+[GuidVenda] varchar(50) NULL
 )
 GO
 CREATE TABLE [Grupo Subgrupo] (
@@ -11042,15 +11047,17 @@ CREATE PROCEDURE [Funcionarios_Update_Registro_01_26]
 @Código_Funcionário int = NULL,
 @Loja int = NULL,
 @Perfil bit = NULL,
-@Perfil2 decimal(18,4) = NULL,
+@Membro_de_Perfil int = NULL,
 @Repique varchar(255) = NULL,
-@Cidade2 decimal(18,4) = NULL,
-@Estado2 decimal(18,4) = NULL,
+@IBGE_Cidade varchar(100) = NULL,
+@IBGE_Estado decimal(18,4) = NULL,
 @Numero int = NULL,
 @Complemento varchar(255) = NULL,
 @Agente bit = NULL
 AS
-UPDATE [Funcionários] SET [Nome Funcionário] = @Nome_Funcionário, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [Telefone] = @Telefone, [Carteira Profissional] = @Carteira_Profissional, [CPF] = @CPF, [Setor] = @Setor, [Cargo] = @Cargo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Data Admissão] = @Data_Admissão, [Data Demissão] = @Data_Demissão, [Habilitado] = @Habilitado, [Observação] = @Observação, [Comissão] = @Comissão, [Tablita] = @Tablita, [Mão Touch Screen] = @Mão_Touch_Screen, [DDD] = @DDD, [Perfil] = @Perfil, [Repique] = @Repique, [Complemento] = @Complemento, [Agente] = @Agente WHERE [Código Funcionário] = @Código_Funcionário AND [Loja] = @Loja AND [Numero] = @Numero
+-- the employee register's save; the city and state also by their IBGE codes
+UPDATE [Funcionários] SET [Nome Funcionário] = @Nome_Funcionário, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [Telefone] = @Telefone, [Carteira Profissional] = @Carteira_Profissional, [CPF] = @CPF, [Setor] = @Setor, [Cargo] = @Cargo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Data Admissão] = @Data_Admissão, [Data Demissão] = @Data_Demissão, [Habilitado] = @Habilitado, [Observação] = @Observação, [Comissão] = @Comissão, [Tablita] = @Tablita, [Mão Touch Screen] = @Mão_Touch_Screen, [DDD] = @DDD, [Perfil] = @Perfil, [Membro de Perfil] = @Membro_de_Perfil, [IBGE Cidade] = @IBGE_Cidade, [IBGE Estado] = @IBGE_Estado, [Numero] = @Numero, [Repique] = @Repique, [Complemento] = @Complemento, [Agente] = @Agente
+WHERE [Código Funcionário] = @Código_Funcionário AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Funcionarios_Verifica_Codigo_Existente]
 @CodigoFuncionario int = NULL,
@@ -11247,15 +11254,17 @@ GO
 CREATE PROCEDURE [Giro_Mesas_Inserir]
 @Código_Loja int = NULL,
 @Data_Caixa datetime = NULL,
-@Periodo decimal(18,4) = NULL,
-@Caixa decimal(18,4) = NULL,
+@Periodo varchar(100) = NULL,
+@Caixa int = NULL,
 @Mesa int = NULL,
-@Cupom decimal(18,4) = NULL,
-@Faturamento varchar(255) = NULL,
+@Cupom int = NULL,
+@Faturamento decimal(18,4) = NULL,
 @Gravar_em_Moviment bit = NULL,
-@guidVendaGravar varchar(255) = NULL
+@guidVendaGravar varchar(50) = NULL
 AS
-INSERT INTO [Giro de Mesas] ([Código Loja], [Data Caixa], [Mesa], [Faturamento]) VALUES (@Código_Loja, @Data_Caixa, @Mesa, @Faturamento)
+-- one turn of the table: the bill that closed it and what it billed
+INSERT INTO [Giro de Mesas] ([Código Loja], [Data Caixa], [Período], [Nº Caixa], [Mesa], [Nº Cupom], [Faturamento], [Gravar em moviment], [GuidVenda])
+VALUES (@Código_Loja, @Data_Caixa, @Periodo, @Caixa, @Mesa, @Cupom, @Faturamento, @Gravar_em_Moviment, @guidVendaGravar)
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Carrega_Grade]
 @Loja int = NULL
@@ -11382,6 +11391,7 @@ CREATE PROCEDURE [Imprime_Monitor_Update]
 @deleta bit = NULL,
 @contador int = NULL
 AS
+-- unused: @Nome_Produto @Observação (the item is found by its code and unique counter; they name the same row)
 -- one more unit of the item made; @deleta finishes it (all units made), numbered in the order items finish
 UPDATE [Monitor] SET [Quantidade Produzida] = ISNULL([Quantidade Produzida], 0) + 1, [Apagado] = @deleta, [Contador Finalização] = CASE WHEN @deleta = 1 THEN (SELECT ISNULL(MAX([Contador Finalização]), 0) + 1 FROM [Monitor]) ELSE [Contador Finalização] END WHERE [Código Produto] = @codigo AND [Contador Unico] = @contador
 GO
