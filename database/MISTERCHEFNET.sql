@@ -11362,7 +11362,7 @@ AS
 SELECT [Código Produto], [Nome Produto], [Observação], [Quantidade], ISNULL([Quantidade Produzida], 0), [Contador Unico] FROM [Monitor] WHERE [Local Impressão] = @nome AND ISNULL([Apagado], 0) = 0 AND ISNULL([ItemCancelado], 0) = 0 ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [Imprime_Monitor_Select_Produtos]
-@m_Esa decimal(18,4) = NULL,
+@Mesa int = NULL,
 @terminal int = NULL,
 @View_Setor_BAR varchar(255) = NULL,
 @View_Setor_COPA varchar(255) = NULL,
@@ -11371,7 +11371,7 @@ CREATE PROCEDURE [Imprime_Monitor_Select_Produtos]
 @View_Setor_COZINHA varchar(255) = NULL,
 @View_Setor_NENHUM varchar(255) = NULL,
 @loja int = NULL,
-@p10 bit = NULL,
+@ModoServico bit = NULL,
 @View_Setor_COPA_4 varchar(255) = NULL,
 @View_Setor_COPA_5 varchar(255) = NULL,
 @View_Setor_COPA_6 varchar(255) = NULL,
@@ -11382,7 +11382,18 @@ CREATE PROCEDURE [Imprime_Monitor_Select_Produtos]
 @Imp_Obs bit = NULL,
 @Imp_Agrup bit = NULL
 AS
-SELECT * FROM [Imprime Monitor] WHERE (@loja IS NULL OR [loja] = @loja)
+-- the items the terminal launched on the table for the sectors the kitchen monitor shows (each @View_Setor_ is a sector's print place, or empty),
+-- not yet on the monitor; with their notes (@Imp_Obs 1) and one line per product and note (@Imp_Agrup 1)
+-- unused: @ModoServico (always sent False)
+SELECT M.[Código Produto], M.[Nome Produto], SUM(ISNULL(M.[Quantidade], 0)) AS [Quantidade],
+CASE WHEN @Imp_Obs = 1 THEN ISNULL(M.[Observação], '') ELSE '' END AS [Observação], M.[Local Impressão], MAX(CASE WHEN M.[1/3] = 1 THEN 1 ELSE 0 END) AS [1/3],
+MIN(M.[Contador Inteiros]) AS [Contador Inteiros], MAX(M.[guidVenda]) AS [GuidVenda]
+FROM [Movimentação] M
+WHERE M.[MESA] = @Mesa AND M.[Terminal] = @terminal AND (M.[loja] = @loja OR M.[loja] IS NULL)
+AND M.[Local Impressão] IN (@View_Setor_BAR, @View_Setor_COPA, @View_Setor_COPA_2, @View_Setor_COPA_3, @View_Setor_COPA_4, @View_Setor_COPA_5, @View_Setor_COPA_6, @View_Setor_COPA_7, @View_Setor_COPA_8, @View_Setor_COPA_9, @View_Setor_COPA_10, @View_Setor_COZINHA, @View_Setor_NENHUM)
+AND NOT EXISTS (SELECT 1 FROM [Monitor] X WHERE X.[mesa] = M.[MESA] AND X.[contador inteiros] = M.[Contador Inteiros])
+GROUP BY M.[Código Produto], M.[Nome Produto], CASE WHEN @Imp_Obs = 1 THEN ISNULL(M.[Observação], '') ELSE '' END, M.[Local Impressão], CASE WHEN @Imp_Agrup = 1 THEN 0 ELSE M.[Contador Inteiros] END
+ORDER BY MIN(M.[Contador Inteiros])
 GO
 CREATE PROCEDURE [Imprime_Monitor_Update]
 @codigo float = NULL,
