@@ -3828,7 +3828,16 @@ CREATE TABLE [Inventario] (
 [Quantidade Estoque] decimal(18,4) NULL,
 [Quantidade Atual] decimal(18,4) NULL,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Operação] varchar(100) NULL,
+[Data Operação] datetime NULL
+)
+GO
+-- the inventory numbers handed out, each to the request (GUID) that asked for it
+CREATE TABLE [Inventario Numeros] (
+[Código Inventario] int IDENTITY(1,1) NOT NULL,
+[Guid] varchar(50) NULL,
+[Data] datetime NULL
 )
 GO
 CREATE TABLE [Inventario Local] (
@@ -3853,7 +3862,9 @@ CREATE TABLE [Inventario Pendente] (
 [Un Compra] varchar(100) NULL,
 [Motivo] varchar(255) NULL,
 [Código Estoque] decimal(18,4) NULL,
-[Diferença] decimal(18,4) NULL
+[Diferença] decimal(18,4) NULL,
+[Operação] varchar(100) NULL,
+[Data Operação] datetime NULL
 )
 GO
 CREATE TABLE [INVETARIO_SPED] (
@@ -11481,7 +11492,7 @@ CREATE PROCEDURE [Inventario_Insert]
 @DiferencaQTDE decimal(18,4) = NULL,
 @Valor decimal(18,4) = NULL,
 @Operador varchar(255) = NULL,
-@Cotacao datetime = NULL,
+@Data datetime = NULL,
 @Operacao varchar(255) = NULL,
 @Loja int = NULL,
 @Código_Inventario int = NULL,
@@ -11489,10 +11500,12 @@ CREATE PROCEDURE [Inventario_Insert]
 @Estoque decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @Fator decimal(18,4) = NULL,
-@Operacao2 datetime = NULL,
+@DataOperacao datetime = NULL,
 @Unidade varchar(255) = NULL
 AS
-INSERT INTO [Inventario] ([Código], [Código Produto], [Produto], [Quantidade Contada], [Quantidade Atual], [Diferença], [Valor], [Operador], [Data], [Loja], [Código Inventario], [Motivo], [Estoque], [Preço Compra], [Unidade]) VALUES (@Código, @Código, @Produto, @ContadaQTDE, @AtualQTDE, @DiferencaQTDE, @Valor, @Operador, @Cotacao, @Loja, @Código_Inventario, @Motivo, @Estoque, @Preço, @Unidade)
+-- one product's line of the applied inventory @Código_Inventario: counted, previous and difference quantities; @Estoque is the auxiliary stock counted (0: the main one)
+INSERT INTO [Inventario] ([Código], [Código Produto], [Produto], [Quantidade Contada], [Quantidade Atual], [Diferença], [Valor], [Operador], [Data], [Operação], [Loja], [Código Inventario], [Motivo], [Estoque], [Código Estoque], [Preço Compra], [Dividido por], [Data Operação], [Unidade])
+VALUES (@Código, @Código, @Produto, @ContadaQTDE, @AtualQTDE, @DiferencaQTDE, @Valor, @Operador, @Data, @Operacao, @Loja, @Código_Inventario, @Motivo, @Estoque, @Estoque, @Preço, @Fator, @DataOperacao, @Unidade)
 GO
 CREATE PROCEDURE [Inventario_Insert_contagem]
 @Código int = NULL,
@@ -11502,7 +11515,7 @@ CREATE PROCEDURE [Inventario_Insert_contagem]
 @DiferencaQTDE decimal(18,4) = NULL,
 @Valor decimal(18,4) = NULL,
 @Operador varchar(255) = NULL,
-@Cotacao datetime = NULL,
+@Data datetime = NULL,
 @Operacao varchar(255) = NULL,
 @Loja int = NULL,
 @NomeInventario varchar(255) = NULL,
@@ -11510,11 +11523,13 @@ CREATE PROCEDURE [Inventario_Insert_contagem]
 @Estoque decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @Fator decimal(18,4) = NULL,
-@Operacao2 datetime = NULL,
+@DataOperacao datetime = NULL,
 @Unidade varchar(255) = NULL,
 @UNDCompra bit = NULL
 AS
-INSERT INTO [Inventario] ([Código], [Produto], [Valor], [Operador], [Loja], [Motivo], [Estoque], [Unidade]) VALUES (@Código, @Produto, @Valor, @Operador, @Loja, @Motivo, @Estoque, @Unidade)
+-- one product's count of the pending (not yet applied) inventory @NomeInventario, as the inventory screen loads it back
+INSERT INTO [Inventario Pendente] ([Código Produto], [Nome Produto], [Inventário], [Estoque], [Diferença], [Valor], [Operador], [Data], [Operação], [Loja], [Nome Inventario], [Motivo], [Código Estoque], [Preço Compra], [Dividido Por], [Data Operação], [Unidade], [Un Compra])
+VALUES (@Código, @Produto, @ContadaQTDE, @AtualQTDE, @DiferencaQTDE, @Valor, @Operador, @Data, @Operacao, @Loja, @NomeInventario, @Motivo, @Estoque, @Preço, @Fator, @DataOperacao, @Unidade, @UNDCompra)
 GO
 CREATE PROCEDURE [Inventario_Mensal_SPED]
 @consultaSQL datetime = NULL,
@@ -11524,9 +11539,11 @@ AS
 SELECT * FROM [Inventario]
 GO
 CREATE PROCEDURE [InventarioGeraNumero]
-@NewGuid varchar(255) = NULL
+@Guid varchar(50) = NULL
 AS
-SELECT * FROM [Inventario]
+-- a new inventory number, handed to the request @Guid
+INSERT INTO [Inventario Numeros] ([Guid], [Data]) VALUES (@Guid, GETDATE())
+SELECT [Código Inventario] FROM [Inventario Numeros] WHERE [Guid] = @Guid
 GO
 CREATE PROCEDURE [ItensHappyHour_AtualizaDisponivel]
 @CodigoProduto varchar(255) = NULL,
