@@ -3868,7 +3868,16 @@ CREATE TABLE [Inventario Pendente] (
 )
 GO
 CREATE TABLE [INVETARIO_SPED] (
-[Loja] int NULL
+[Loja] int NULL,
+[Data_Referencia] datetime NULL,
+[Código Produto] float NULL,
+[Nome Produto] varchar(100) NULL,
+[Unidade] varchar(100) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Valor Unitario] decimal(18,4) NULL,
+[Nº Caixa] int NULL,
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Invetario_SPED_Auxiliar] (
@@ -11532,11 +11541,26 @@ INSERT INTO [Inventario Pendente] ([Código Produto], [Nome Produto], [Inventár
 VALUES (@Código, @Produto, @ContadaQTDE, @AtualQTDE, @DiferencaQTDE, @Valor, @Operador, @Data, @Operacao, @Loja, @NomeInventario, @Motivo, @Estoque, @Preço, @Fator, @DataOperacao, @Unidade, @UNDCompra)
 GO
 CREATE PROCEDURE [Inventario_Mensal_SPED]
-@consultaSQL datetime = NULL,
-@consultaSQL2 varchar(255) = NULL,
-@CaixaNumero decimal(18,4) = NULL
+@DataReferencia datetime = NULL,
+@Continua varchar(1) = NULL,
+@Caixa int = NULL
 AS
-SELECT * FROM [Inventario]
+-- the month's closing stock for the SPED (Bloco H): each product's quantity and purchase price at @DataReferencia,
+-- written by the register @Caixa; @Continua 'N' starts it, 'S' resumes a failed run with the products still missing.
+-- [Invetario_SPED_Auxiliar] keeps its state: 1 running, 0 done (the program marks 2 on failure)
+IF @Continua = 'N'
+BEGIN
+DELETE FROM [INVETARIO_SPED] WHERE [Data_Referencia] = @DataReferencia
+DELETE FROM [Invetario_SPED_Auxiliar] WHERE [Data_Referencia] = @DataReferencia
+INSERT INTO [Invetario_SPED_Auxiliar] ([Data_Referencia], [STATUS]) VALUES (@DataReferencia, 1)
+END
+ELSE
+UPDATE [Invetario_SPED_Auxiliar] SET [STATUS] = 1 WHERE [Data_Referencia] = @DataReferencia
+INSERT INTO [INVETARIO_SPED] ([Data_Referencia], [Loja], [Código Produto], [Nome Produto], [Unidade], [Quantidade], [Valor Unitario], [Nº Caixa], [Gravar em moviment])
+SELECT @DataReferencia, E.[Loja], E.[Código Produto], E.[Nome Produto], E.[Unidade], ISNULL(E.[Quantidade Estoque], 0), ISNULL(E.[Preço Compra], 0), @Caixa, 1
+FROM [Estoque] E
+WHERE NOT EXISTS (SELECT 1 FROM [INVETARIO_SPED] S WHERE S.[Data_Referencia] = @DataReferencia AND S.[Loja] = E.[Loja] AND S.[Código Produto] = E.[Código Produto])
+UPDATE [Invetario_SPED_Auxiliar] SET [STATUS] = 0 WHERE [Data_Referencia] = @DataReferencia
 GO
 CREATE PROCEDURE [InventarioGeraNumero]
 @Guid varchar(50) = NULL
