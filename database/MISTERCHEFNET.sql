@@ -3892,7 +3892,8 @@ CREATE TABLE [itenshappyhour] (
 [CodProdutoHappyHour] int NULL,
 [QTDDISPONIVEL] decimal(18,4) NULL,
 [QtdOriginal] decimal(18,4) NULL,
-[codloja] int NULL
+[codloja] int NULL,
+[CodProdutoPai] int NULL
 )
 GO
 CREATE TABLE [Live Status] (
@@ -11570,14 +11571,16 @@ INSERT INTO [Inventario Numeros] ([Guid], [Data]) VALUES (@Guid, GETDATE())
 SELECT [Código Inventario] FROM [Inventario Numeros] WHERE [Guid] = @Guid
 GO
 CREATE PROCEDURE [ItensHappyHour_AtualizaDisponivel]
-@CodigoProduto varchar(255) = NULL,
-@flgEntradaSaida varchar(255) = NULL,
-@Qtde varchar(255) = NULL,
+@CodigoProduto float = NULL,
+@flgEntradaSaida varchar(1) = NULL,
+@Qtde decimal(18,4) = NULL,
 @ContadorUnicoPai int = NULL,
-@ContadorUnicoFilho varchar(255) = NULL,
+@ContadorUnicoFilho int = NULL,
 @Mesa int = NULL
 AS
-SELECT * FROM [itenshappyhour] WHERE (@ContadorUnicoPai IS NULL OR [ContadorUnico] = @ContadorUnicoPai) AND (@Mesa IS NULL OR [MESA] = @Mesa)
+-- the happy-hour item the table's main item (@ContadorUnicoPai) gives: 'S' delivers @Qtde of it (as the item @ContadorUnicoFilho), 'E' takes it back
+UPDATE [itenshappyhour] SET [QTDDISPONIVEL] = ISNULL([QTDDISPONIVEL], 0) + CASE WHEN @flgEntradaSaida = 'E' THEN @Qtde ELSE -@Qtde END, [CONTADORPRODUTOS] = @ContadorUnicoFilho
+WHERE [CodProdutoHappyHour] = @CodigoProduto AND [ContadorUnico] = @ContadorUnicoPai AND [MESA] = @Mesa
 GO
 CREATE PROCEDURE [ItensHappyHour_DeleteF8]
 @MESA int = NULL
@@ -11588,7 +11591,10 @@ CREATE PROCEDURE [ItensHappyHour_Select]
 @Mesa int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [itenshappyhour] WHERE (@Mesa IS NULL OR [MESA] = @Mesa)
+-- the happy-hour items the table's items give, with what is still to deliver
+SELECT I.[CodProdutoHappyHour], I.[codloja] AS [CodLoja], I.[QtdOriginal], I.[QTDDISPONIVEL] AS [QtdDisponivel], E.[Nome Produto], I.[CodProdutoPai], I.[ContadorUnico]
+FROM [itenshappyhour] I LEFT JOIN [Estoque] E ON E.[Código Produto] = I.[CodProdutoHappyHour] AND E.[Loja] = I.[codloja]
+WHERE I.[MESA] = @Mesa AND I.[codloja] = @Loja
 GO
 CREATE PROCEDURE [ItensHappyHour_ZeraQuantidade]
 @Mesa int = NULL
