@@ -6751,8 +6751,10 @@ AS
 SELECT * FROM [Area_Loja]
 GO
 CREATE PROCEDURE [Area_Loja_Seleciona_NOME]
+@Nome varchar(255) = NULL
 AS
-SELECT * FROM [Area_Loja]
+-- the areas already registered under the name (the register refuses a second one)
+SELECT * FROM [Area_Loja] WHERE [NOME_AREA] = @Nome
 GO
 CREATE PROCEDURE [Area_Loja_Seleciona_Registro]
 @Codigo int = NULL
@@ -10343,8 +10345,8 @@ CREATE PROCEDURE [Estoque_Verifica_Auxiliar]
 @Local_Produção varchar(255) = NULL,
 @Loja int = NULL
 AS
--- the auxiliary stock the terminal's production point sells from (none: the main stock)
-SELECT [Código Estoque] FROM [Estoque Terminais] WHERE [Terminal] = @Terminal AND [Local Produção] = @Local_Produção AND [Loja] = @Loja
+-- the auxiliary stock the terminal's production point sells from (none: the main stock), by its whole-number code as the caller passes it on
+SELECT CAST([Código Estoque] AS int) AS [Código Estoque] FROM [Estoque Terminais] WHERE [Terminal] = @Terminal AND [Local Produção] = @Local_Produção AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Verifica_Auxiliar_Produto]
 @Produto float = NULL,
