@@ -3912,22 +3912,22 @@ CREATE TABLE [Mapa Resumo] (
 [TP 14] varchar(100) NULL,
 [TP 15] varchar(100) NULL,
 [TP 16] varchar(100) NULL,
-[Tipo TP 01] int NULL,
-[Tipo TP 02] int NULL,
-[Tipo TP 03] int NULL,
-[Tipo TP 04] int NULL,
-[Tipo TP 05] int NULL,
-[Tipo TP 06] int NULL,
-[Tipo TP 07] int NULL,
-[Tipo TP 08] int NULL,
-[Tipo TP 09] int NULL,
-[Tipo TP 10] int NULL,
-[Tipo TP 11] int NULL,
-[Tipo TP 12] int NULL,
-[Tipo TP 13] int NULL,
-[Tipo TP 14] int NULL,
-[Tipo TP 15] int NULL,
-[Tipo TP 16] int NULL,
+[Tipo TP 01] varchar(10) NULL,
+[Tipo TP 02] varchar(10) NULL,
+[Tipo TP 03] varchar(10) NULL,
+[Tipo TP 04] varchar(10) NULL,
+[Tipo TP 05] varchar(10) NULL,
+[Tipo TP 06] varchar(10) NULL,
+[Tipo TP 07] varchar(10) NULL,
+[Tipo TP 08] varchar(10) NULL,
+[Tipo TP 09] varchar(10) NULL,
+[Tipo TP 10] varchar(10) NULL,
+[Tipo TP 11] varchar(10) NULL,
+[Tipo TP 12] varchar(10) NULL,
+[Tipo TP 13] varchar(10) NULL,
+[Tipo TP 14] varchar(10) NULL,
+[Tipo TP 15] varchar(10) NULL,
+[Tipo TP 16] varchar(10) NULL,
 [Base Calculo TP 01] decimal(18,4) NULL,
 [Base Calculo TP 02] decimal(18,4) NULL,
 [Base Calculo TP 03] decimal(18,4) NULL,
@@ -3963,7 +3963,7 @@ CREATE TABLE [Mapa Resumo] (
 [Totalizador de Cancelamentos de Nao Fiscais] decimal(18,4) NULL,
 [Totalizador de Descontos de Nao Fiscais] decimal(18,4) NULL,
 [Totalizador de Acrescimos de Nao Fiscais] decimal(18,4) NULL,
-[Incidencia Desconto ISSQN] decimal(18,4) NULL,
+[Incidencia Desconto ISSQN] varchar(100) NULL,
 [CNPJ] varchar(20) NULL,
 [IE] varchar(20) NULL,
 [Gravar em Moviment] bit NULL DEFAULT 0,
@@ -4014,22 +4014,22 @@ CREATE TABLE [Mapa Resumo Local] (
 [TP 14] varchar(100) NULL,
 [TP 15] varchar(100) NULL,
 [TP 16] varchar(100) NULL,
-[Tipo TP 01] int NULL,
-[Tipo TP 02] int NULL,
-[Tipo TP 03] int NULL,
-[Tipo TP 04] int NULL,
-[Tipo TP 05] int NULL,
-[Tipo TP 06] int NULL,
-[Tipo TP 07] int NULL,
-[Tipo TP 08] int NULL,
-[Tipo TP 09] int NULL,
-[Tipo TP 10] int NULL,
-[Tipo TP 11] int NULL,
-[Tipo TP 12] int NULL,
-[Tipo TP 13] int NULL,
-[Tipo TP 14] int NULL,
-[Tipo TP 15] int NULL,
-[Tipo TP 16] int NULL,
+[Tipo TP 01] varchar(10) NULL,
+[Tipo TP 02] varchar(10) NULL,
+[Tipo TP 03] varchar(10) NULL,
+[Tipo TP 04] varchar(10) NULL,
+[Tipo TP 05] varchar(10) NULL,
+[Tipo TP 06] varchar(10) NULL,
+[Tipo TP 07] varchar(10) NULL,
+[Tipo TP 08] varchar(10) NULL,
+[Tipo TP 09] varchar(10) NULL,
+[Tipo TP 10] varchar(10) NULL,
+[Tipo TP 11] varchar(10) NULL,
+[Tipo TP 12] varchar(10) NULL,
+[Tipo TP 13] varchar(10) NULL,
+[Tipo TP 14] varchar(10) NULL,
+[Tipo TP 15] varchar(10) NULL,
+[Tipo TP 16] varchar(10) NULL,
 [Base Calculo TP 01] decimal(18,4) NULL,
 [Base Calculo TP 02] decimal(18,4) NULL,
 [Base Calculo TP 03] decimal(18,4) NULL,
@@ -4065,7 +4065,7 @@ CREATE TABLE [Mapa Resumo Local] (
 [Totalizador de Cancelamentos de Nao Fiscais] decimal(18,4) NULL,
 [Totalizador de Descontos de Nao Fiscais] decimal(18,4) NULL,
 [Totalizador de Acrescimos de Nao Fiscais] decimal(18,4) NULL,
-[Incidencia Desconto ISSQN] decimal(18,4) NULL,
+[Incidencia Desconto ISSQN] varchar(100) NULL,
 [CNPJ] varchar(20) NULL,
 [IE] varchar(20) NULL,
 [Gravar em Moviment] bit NULL DEFAULT 0,
@@ -4120,7 +4120,10 @@ CREATE TABLE [MIX_MODELO_LOJA] (
 [CODIGO_MODELO] varchar(50) NULL,
 [Código Loja] int NULL,
 [DT_ULTIMA_ATUALIZACAO] datetime NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[ID_MIX] int NULL,
+[GRUPO] varchar(100) NULL,
+[SUBGRUPO] varchar(100) NULL
 )
 GO
 CREATE TABLE [Modelo_Loja] (
@@ -4143,6 +4146,7 @@ GO
 CREATE TABLE [Modo Preparo] (
 [Loja] int NULL,
 [Código Produto] float NULL,
+[Modo Preparo] varchar(max) NULL,
 [Não] varchar(100) NULL,
 [foi] varchar(100) NULL,
 [possível] varchar(100) NULL,
@@ -11636,16 +11640,106 @@ AND ((@Pesquisa = 'CRZ' AND [CRZ] = @Numero)
 ORDER BY [Data Movimento] DESC, [ID] DESC
 GO
 CREATE PROCEDURE [Mapa_Resumo_Insert]
-@ConfigDiaECF datetime = NULL,
-@Nº_Serie_ECF varchar(255) = NULL,
-@MF_Adicional varchar(255) = NULL,
+@Data_Movimento datetime = NULL,
+@Nº_Serie_ECF varchar(100) = NULL,
+@MF_Adicional varchar(100) = NULL,
 @Tipo_ECF int = NULL,
-@Marca_ECF varchar(255) = NULL,
-@Modelo_ECF varchar(255) = NULL,
+@Marca_ECF varchar(100) = NULL,
+@Modelo_ECF varchar(100) = NULL,
 @Versao_do_SB int = NULL,
-@HoraSB varchar(255) = NULL
+@Data_Hora_Instalacao_SB datetime = NULL,
+@Nº_ECF int = NULL,
+@Nº_Ordem_Usuario int = NULL,
+@CRZ int = NULL,
+@COO int = NULL,
+@CRO int = NULL,
+@Data_Hora_Emissao_Z datetime = NULL,
+@Venda_Bruta varchar(100) = NULL,
+@Totalizador_Geral decimal(18,4) = NULL,
+@Z_Automatica varchar(100) = NULL,
+@TP_01 varchar(100) = NULL,
+@TP_02 varchar(100) = NULL,
+@TP_03 varchar(100) = NULL,
+@TP_04 varchar(100) = NULL,
+@TP_05 varchar(100) = NULL,
+@TP_06 varchar(100) = NULL,
+@TP_07 varchar(100) = NULL,
+@TP_08 varchar(100) = NULL,
+@TP_09 varchar(100) = NULL,
+@TP_10 varchar(100) = NULL,
+@TP_11 varchar(100) = NULL,
+@TP_12 varchar(100) = NULL,
+@TP_13 varchar(100) = NULL,
+@TP_14 varchar(100) = NULL,
+@TP_15 varchar(100) = NULL,
+@TP_16 varchar(100) = NULL,
+@Tipo_TP_01 varchar(10) = NULL,
+@Tipo_TP_02 varchar(10) = NULL,
+@Tipo_TP_03 varchar(10) = NULL,
+@Tipo_TP_04 varchar(10) = NULL,
+@Tipo_TP_05 varchar(10) = NULL,
+@Tipo_TP_06 varchar(10) = NULL,
+@Tipo_TP_07 varchar(10) = NULL,
+@Tipo_TP_08 varchar(10) = NULL,
+@Tipo_TP_09 varchar(10) = NULL,
+@Tipo_TP_10 varchar(10) = NULL,
+@Tipo_TP_11 varchar(10) = NULL,
+@Tipo_TP_12 varchar(10) = NULL,
+@Tipo_TP_13 varchar(10) = NULL,
+@Tipo_TP_14 varchar(10) = NULL,
+@Tipo_TP_15 varchar(10) = NULL,
+@Tipo_TP_16 varchar(10) = NULL,
+@Base_Calculo_TP_01 decimal(18,4) = NULL,
+@Base_Calculo_TP_02 decimal(18,4) = NULL,
+@Base_Calculo_TP_03 decimal(18,4) = NULL,
+@Base_Calculo_TP_04 decimal(18,4) = NULL,
+@Base_Calculo_TP_05 decimal(18,4) = NULL,
+@Base_Calculo_TP_06 decimal(18,4) = NULL,
+@Base_Calculo_TP_07 decimal(18,4) = NULL,
+@Base_Calculo_TP_08 decimal(18,4) = NULL,
+@Base_Calculo_TP_09 decimal(18,4) = NULL,
+@Base_Calculo_TP_10 decimal(18,4) = NULL,
+@Base_Calculo_TP_11 decimal(18,4) = NULL,
+@Base_Calculo_TP_12 decimal(18,4) = NULL,
+@Base_Calculo_TP_13 decimal(18,4) = NULL,
+@Base_Calculo_TP_14 decimal(18,4) = NULL,
+@Base_Calculo_TP_15 decimal(18,4) = NULL,
+@Base_Calculo_TP_16 decimal(18,4) = NULL,
+@Nº_Caixa int = NULL,
+@Nº_Loja int = NULL,
+@Totalizador_de_Insencao_de_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Nao_Incidencia_de_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Substituicao_Tributaria_de_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Insencao_de_ISSQN decimal(18,4) = NULL,
+@Totalizador_de_Nao_Incidencia_de_ISSQN decimal(18,4) = NULL,
+@Totalizador_de_Substituicao_Tributaria_de_ISSQN decimal(18,4) = NULL,
+@Totalizador_de_Descontos_em_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Descontos_em_ISSQN decimal(18,4) = NULL,
+@Totalizador_de_Acrescimos_em_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Acrescimos_em_ISSQN decimal(18,4) = NULL,
+@Totalizador_de_Cancelamentos_em_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Cancelamentos_em_ISSQN decimal(18,4) = NULL,
+@Totalizadores_Parciais_Nao_Sujeitos_ao_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Sangria decimal(18,4) = NULL,
+@Totalizador_de_Suprimento decimal(18,4) = NULL,
+@Totalizador_de_Cancelamentos_de_Nao_Fiscais decimal(18,4) = NULL,
+@Totalizador_de_Descontos_de_Nao_Fiscais decimal(18,4) = NULL,
+@Totalizador_de_Acrescimos_de_Nao_Fiscais decimal(18,4) = NULL,
+@Incidencia_Desconto_ISSQN varchar(100) = NULL,
+@CNPJ varchar(20) = NULL,
+@IE varchar(20) = NULL,
+@Venda_Líquida varchar(100) = NULL,
+@Gravar_em_Moviment bit = NULL,
+@Gravado_Operador bit = NULL,
+@Destino_Servidor int = NULL,
+@NFCe bit = NULL,
+@SAT bit = NULL
 AS
-INSERT INTO [Mapa Resumo] ([Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB]) VALUES (@Nº_Serie_ECF, @MF_Adicional, @Tipo_ECF, @Marca_ECF, @Modelo_ECF, @Versao_do_SB)
+-- unused: @Gravado_Operador (the local map of the Z has no column for who recorded it; [Manual] marks hand-entered ones)
+-- unused: @Destino_Servidor (the server is the connection the caller opens)
+-- unused: @NFCe @SAT (the terminal's mode, kept in its settings, not in the map of the Z)
+INSERT INTO [Mapa Resumo Local] ([Data Movimento], [Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB], [Data/Hora Instalacao SB], [Nº ECF], [Nº Ordem Usuario], [CRZ], [COO], [CRO], [Data/Hora Emissao Z], [Venda Bruta], [Totalizador Geral], [Z Automatica], [TP 01], [TP 02], [TP 03], [TP 04], [TP 05], [TP 06], [TP 07], [TP 08], [TP 09], [TP 10], [TP 11], [TP 12], [TP 13], [TP 14], [TP 15], [TP 16], [Tipo TP 01], [Tipo TP 02], [Tipo TP 03], [Tipo TP 04], [Tipo TP 05], [Tipo TP 06], [Tipo TP 07], [Tipo TP 08], [Tipo TP 09], [Tipo TP 10], [Tipo TP 11], [Tipo TP 12], [Tipo TP 13], [Tipo TP 14], [Tipo TP 15], [Tipo TP 16], [Base Calculo TP 01], [Base Calculo TP 02], [Base Calculo TP 03], [Base Calculo TP 04], [Base Calculo TP 05], [Base Calculo TP 06], [Base Calculo TP 07], [Base Calculo TP 08], [Base Calculo TP 09], [Base Calculo TP 10], [Base Calculo TP 11], [Base Calculo TP 12], [Base Calculo TP 13], [Base Calculo TP 14], [Base Calculo TP 15], [Base Calculo TP 16], [Nº Caixa], [Nº Loja], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ISSQN], [Totalizador de Nao Incidencia de ISSQN], [Totalizador de Substituicao Tributaria de ISSQN], [Totalizador de Descontos em ICMS], [Totalizador de Descontos em ISSQN], [Totalizador de Acrescimos em ICMS], [Totalizador de Acrescimos em ISSQN], [Totalizador de Cancelamentos em ICMS], [Totalizador de Cancelamentos em ISSQN], [Totalizadores Parciais Nao Sujeitos ao ICMS], [Totalizador de Sangria], [Totalizador de Suprimento], [Totalizador de Cancelamentos de Nao Fiscais], [Totalizador de Descontos de Nao Fiscais], [Totalizador de Acrescimos de Nao Fiscais], [Incidencia Desconto ISSQN], [CNPJ], [IE], [Venda Líquida], [Gravar em Moviment], [Manual])
+VALUES (@Data_Movimento, @Nº_Serie_ECF, @MF_Adicional, @Tipo_ECF, @Marca_ECF, @Modelo_ECF, @Versao_do_SB, @Data_Hora_Instalacao_SB, @Nº_ECF, @Nº_Ordem_Usuario, @CRZ, @COO, @CRO, @Data_Hora_Emissao_Z, @Venda_Bruta, @Totalizador_Geral, @Z_Automatica, @TP_01, @TP_02, @TP_03, @TP_04, @TP_05, @TP_06, @TP_07, @TP_08, @TP_09, @TP_10, @TP_11, @TP_12, @TP_13, @TP_14, @TP_15, @TP_16, @Tipo_TP_01, @Tipo_TP_02, @Tipo_TP_03, @Tipo_TP_04, @Tipo_TP_05, @Tipo_TP_06, @Tipo_TP_07, @Tipo_TP_08, @Tipo_TP_09, @Tipo_TP_10, @Tipo_TP_11, @Tipo_TP_12, @Tipo_TP_13, @Tipo_TP_14, @Tipo_TP_15, @Tipo_TP_16, @Base_Calculo_TP_01, @Base_Calculo_TP_02, @Base_Calculo_TP_03, @Base_Calculo_TP_04, @Base_Calculo_TP_05, @Base_Calculo_TP_06, @Base_Calculo_TP_07, @Base_Calculo_TP_08, @Base_Calculo_TP_09, @Base_Calculo_TP_10, @Base_Calculo_TP_11, @Base_Calculo_TP_12, @Base_Calculo_TP_13, @Base_Calculo_TP_14, @Base_Calculo_TP_15, @Base_Calculo_TP_16, @Nº_Caixa, @Nº_Loja, @Totalizador_de_Insencao_de_ICMS, @Totalizador_de_Nao_Incidencia_de_ICMS, @Totalizador_de_Substituicao_Tributaria_de_ICMS, @Totalizador_de_Insencao_de_ISSQN, @Totalizador_de_Nao_Incidencia_de_ISSQN, @Totalizador_de_Substituicao_Tributaria_de_ISSQN, @Totalizador_de_Descontos_em_ICMS, @Totalizador_de_Descontos_em_ISSQN, @Totalizador_de_Acrescimos_em_ICMS, @Totalizador_de_Acrescimos_em_ISSQN, @Totalizador_de_Cancelamentos_em_ICMS, @Totalizador_de_Cancelamentos_em_ISSQN, @Totalizadores_Parciais_Nao_Sujeitos_ao_ICMS, @Totalizador_de_Sangria, @Totalizador_de_Suprimento, @Totalizador_de_Cancelamentos_de_Nao_Fiscais, @Totalizador_de_Descontos_de_Nao_Fiscais, @Totalizador_de_Acrescimos_de_Nao_Fiscais, @Incidencia_Desconto_ISSQN, @CNPJ, @IE, @Venda_Líquida, @Gravar_em_Moviment, 0)
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select]
 @Loja int = NULL
@@ -11663,96 +11757,93 @@ GO
 CREATE PROCEDURE [Mapa_Resumo_Update]
 @ID int = NULL,
 @Data_Movimento datetime = NULL,
-@Nº_Serie_ECF varchar(255) = NULL,
-@p4 varchar(255) = NULL,
+@Nº_Serie_ECF varchar(100) = NULL,
+@MF_Adicional varchar(100) = NULL,
 @Tipo_ECF int = NULL,
-@Marca_ECF varchar(255) = NULL,
-@Modelo_ECF varchar(255) = NULL,
-@VersaoSoftwareBasico varchar(255) = NULL,
-@DataSoftwareBasico datetime = NULL,
-@NumeroECF decimal(18,4) = NULL,
+@Marca_ECF varchar(100) = NULL,
+@Modelo_ECF varchar(100) = NULL,
+@Versao_do_SB int = NULL,
+@Data_Hora_Instalacao_SB datetime = NULL,
+@Nº_ECF int = NULL,
 @Nº_Ordem_Usuario int = NULL,
 @CRZ int = NULL,
 @COO int = NULL,
 @CRO int = NULL,
 @Data_Hora_Emissao_Z datetime = NULL,
-@Venda_Bruta varchar(255) = NULL,
+@Venda_Bruta varchar(100) = NULL,
 @Totalizador_Geral decimal(18,4) = NULL,
-@TP_01 varchar(255) = NULL,
-@TP_02 varchar(255) = NULL,
-@TP_03 varchar(255) = NULL,
-@TP_04 varchar(255) = NULL,
-@TP_05 varchar(255) = NULL,
-@TP_06 varchar(255) = NULL,
-@TP_07 varchar(255) = NULL,
-@TP_08 varchar(255) = NULL,
-@TP_09 varchar(255) = NULL,
-@TP_10 varchar(255) = NULL,
-@TP_11 varchar(255) = NULL,
-@TP_12 varchar(255) = NULL,
-@TP_13 varchar(255) = NULL,
-@TP_14 varchar(255) = NULL,
-@TP_15 varchar(255) = NULL,
-@TP_16 varchar(255) = NULL,
-@TP01 varchar(255) = NULL,
-@TP02 varchar(255) = NULL,
-@TP03 varchar(255) = NULL,
-@TP04 varchar(255) = NULL,
-@TP05 varchar(255) = NULL,
-@TP06 varchar(255) = NULL,
-@TP07 varchar(255) = NULL,
-@TP08 varchar(255) = NULL,
-@TP09 varchar(255) = NULL,
-@TP10 varchar(255) = NULL,
-@TP11 varchar(255) = NULL,
-@TP12 varchar(255) = NULL,
-@TP13 varchar(255) = NULL,
-@TP14 varchar(255) = NULL,
-@TP15 varchar(255) = NULL,
-@TP16 varchar(255) = NULL,
-@CalculoBaseTP01 decimal(18,4) = NULL,
-@CalculoBaseTP02 decimal(18,4) = NULL,
-@CalculoBaseTP03 decimal(18,4) = NULL,
-@CalculoBaseTP04 decimal(18,4) = NULL,
-@CalculoBaseTP05 decimal(18,4) = NULL,
-@CalculoBaseTP06 decimal(18,4) = NULL,
-@CalculoBaseTP07 decimal(18,4) = NULL,
-@CalculoBaseTP08 decimal(18,4) = NULL,
-@CalculoBaseTP09 decimal(18,4) = NULL,
-@CalculoBaseTP10 decimal(18,4) = NULL,
-@CalculoBaseTP11 decimal(18,4) = NULL,
-@CalculoBaseTP12 decimal(18,4) = NULL,
-@CalculoBaseTP13 decimal(18,4) = NULL,
-@CalculoBaseTP14 decimal(18,4) = NULL,
-@CalculoBaseTP15 decimal(18,4) = NULL,
-@CalculoBaseTP16 decimal(18,4) = NULL,
-@NumeroCaixa decimal(18,4) = NULL,
+@TP_01 varchar(100) = NULL,
+@TP_02 varchar(100) = NULL,
+@TP_03 varchar(100) = NULL,
+@TP_04 varchar(100) = NULL,
+@TP_05 varchar(100) = NULL,
+@TP_06 varchar(100) = NULL,
+@TP_07 varchar(100) = NULL,
+@TP_08 varchar(100) = NULL,
+@TP_09 varchar(100) = NULL,
+@TP_10 varchar(100) = NULL,
+@TP_11 varchar(100) = NULL,
+@TP_12 varchar(100) = NULL,
+@TP_13 varchar(100) = NULL,
+@TP_14 varchar(100) = NULL,
+@TP_15 varchar(100) = NULL,
+@TP_16 varchar(100) = NULL,
+@Tipo_TP_01 varchar(10) = NULL,
+@Tipo_TP_02 varchar(10) = NULL,
+@Tipo_TP_03 varchar(10) = NULL,
+@Tipo_TP_04 varchar(10) = NULL,
+@Tipo_TP_05 varchar(10) = NULL,
+@Tipo_TP_06 varchar(10) = NULL,
+@Tipo_TP_07 varchar(10) = NULL,
+@Tipo_TP_08 varchar(10) = NULL,
+@Tipo_TP_09 varchar(10) = NULL,
+@Tipo_TP_10 varchar(10) = NULL,
+@Tipo_TP_11 varchar(10) = NULL,
+@Tipo_TP_12 varchar(10) = NULL,
+@Tipo_TP_13 varchar(10) = NULL,
+@Tipo_TP_14 varchar(10) = NULL,
+@Tipo_TP_15 varchar(10) = NULL,
+@Tipo_TP_16 varchar(10) = NULL,
+@Base_Calculo_TP_01 decimal(18,4) = NULL,
+@Base_Calculo_TP_02 decimal(18,4) = NULL,
+@Base_Calculo_TP_03 decimal(18,4) = NULL,
+@Base_Calculo_TP_04 decimal(18,4) = NULL,
+@Base_Calculo_TP_05 decimal(18,4) = NULL,
+@Base_Calculo_TP_06 decimal(18,4) = NULL,
+@Base_Calculo_TP_07 decimal(18,4) = NULL,
+@Base_Calculo_TP_08 decimal(18,4) = NULL,
+@Base_Calculo_TP_09 decimal(18,4) = NULL,
+@Base_Calculo_TP_10 decimal(18,4) = NULL,
+@Base_Calculo_TP_11 decimal(18,4) = NULL,
+@Base_Calculo_TP_12 decimal(18,4) = NULL,
+@Base_Calculo_TP_13 decimal(18,4) = NULL,
+@Base_Calculo_TP_14 decimal(18,4) = NULL,
+@Base_Calculo_TP_15 decimal(18,4) = NULL,
+@Base_Calculo_TP_16 decimal(18,4) = NULL,
+@Nº_Caixa int = NULL,
 @Totalizador_de_Insencao_de_ICMS decimal(18,4) = NULL,
 @Totalizador_de_Nao_Incidencia_de_ICMS decimal(18,4) = NULL,
 @Totalizador_de_Substituicao_Tributaria_de_ICMS decimal(18,4) = NULL,
 @Totalizador_de_Insencao_de_ISSQN decimal(18,4) = NULL,
 @Totalizador_de_Nao_Incidencia_de_ISSQN decimal(18,4) = NULL,
 @Totalizador_de_Substituicao_Tributaria_de_ISSQN decimal(18,4) = NULL,
-@TotalizadorDescontoICMS decimal(18,4) = NULL,
-@TotalizadorDescontoISSQN decimal(18,4) = NULL,
+@Totalizador_de_Descontos_em_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Descontos_em_ISSQN decimal(18,4) = NULL,
 @Totalizador_de_Acrescimos_em_ICMS decimal(18,4) = NULL,
 @Totalizador_de_Acrescimos_em_ISSQN decimal(18,4) = NULL,
-@TotalizadorCancelamentoICMS decimal(18,4) = NULL,
-@TotalizadorCancelamentoISSQN decimal(18,4) = NULL,
-@p79 varchar(255) = NULL,
-@p80 varchar(255) = NULL,
+@Totalizador_de_Cancelamentos_em_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Cancelamentos_em_ISSQN decimal(18,4) = NULL,
+@Totalizadores_Parciais_Nao_Sujeitos_ao_ICMS decimal(18,4) = NULL,
 @Totalizador_de_Sangria decimal(18,4) = NULL,
 @Totalizador_de_Suprimento decimal(18,4) = NULL,
-@p83 varchar(255) = NULL,
-@p84 varchar(255) = NULL,
-@p85 varchar(255) = NULL,
-@p86 varchar(255) = NULL,
-@p87 varchar(255) = NULL,
-@p88 varchar(255) = NULL,
-@s varchar(255) = NULL,
-@Venda_Líquida varchar(255) = NULL
+@Totalizador_de_Cancelamentos_de_Nao_Fiscais decimal(18,4) = NULL,
+@Totalizador_de_Descontos_de_Nao_Fiscais decimal(18,4) = NULL,
+@Totalizador_de_Acrescimos_de_Nao_Fiscais decimal(18,4) = NULL,
+@Incidencia_Desconto_ISSQN varchar(100) = NULL,
+@Venda_Líquida varchar(100) = NULL
 AS
-UPDATE [Mapa Resumo] SET [Data Movimento] = @Data_Movimento, [Tipo ECF] = @Tipo_ECF, [Marca ECF] = @Marca_ECF, [Modelo ECF] = @Modelo_ECF, [CRZ] = @CRZ, [COO] = @COO, [CRO] = @CRO, [Data/Hora Emissao Z] = @Data_Hora_Emissao_Z, [Venda Bruta] = @Venda_Bruta, [Totalizador Geral] = @Totalizador_Geral, [TP 01] = @TP_01, [TP 02] = @TP_02, [TP 03] = @TP_03, [TP 04] = @TP_04, [TP 05] = @TP_05, [TP 06] = @TP_06, [TP 07] = @TP_07, [TP 08] = @TP_08, [TP 09] = @TP_09, [TP 10] = @TP_10, [TP 11] = @TP_11, [TP 12] = @TP_12, [TP 13] = @TP_13, [TP 14] = @TP_14, [TP 15] = @TP_15, [TP 16] = @TP_16, [Totalizador de Insencao de ICMS] = @Totalizador_de_Insencao_de_ICMS, [Totalizador de Nao Incidencia de ICMS] = @Totalizador_de_Nao_Incidencia_de_ICMS, [Totalizador de Substituicao Tributaria de ICMS] = @Totalizador_de_Substituicao_Tributaria_de_ICMS, [Totalizador de Insencao de ISSQN] = @Totalizador_de_Insencao_de_ISSQN, [Totalizador de Nao Incidencia de ISSQN] = @Totalizador_de_Nao_Incidencia_de_ISSQN, [Totalizador de Substituicao Tributaria de ISSQN] = @Totalizador_de_Substituicao_Tributaria_de_ISSQN, [Totalizador de Acrescimos em ICMS] = @Totalizador_de_Acrescimos_em_ICMS, [Totalizador de Acrescimos em ISSQN] = @Totalizador_de_Acrescimos_em_ISSQN, [Totalizador de Sangria] = @Totalizador_de_Sangria, [Totalizador de Suprimento] = @Totalizador_de_Suprimento, [Venda Líquida] = @Venda_Líquida WHERE [ID] = @ID AND [Nº Serie ECF] = @Nº_Serie_ECF AND [Nº Ordem Usuario] = @Nº_Ordem_Usuario
+UPDATE [Mapa Resumo] SET [Data Movimento] = @Data_Movimento, [Nº Serie ECF] = @Nº_Serie_ECF, [MF Adicional] = @MF_Adicional, [Tipo ECF] = @Tipo_ECF, [Marca ECF] = @Marca_ECF, [Modelo ECF] = @Modelo_ECF, [Versao do SB] = @Versao_do_SB, [Data/Hora Instalacao SB] = @Data_Hora_Instalacao_SB, [Nº ECF] = @Nº_ECF, [Nº Ordem Usuario] = @Nº_Ordem_Usuario, [CRZ] = @CRZ, [COO] = @COO, [CRO] = @CRO, [Data/Hora Emissao Z] = @Data_Hora_Emissao_Z, [Venda Bruta] = @Venda_Bruta, [Totalizador Geral] = @Totalizador_Geral, [TP 01] = @TP_01, [TP 02] = @TP_02, [TP 03] = @TP_03, [TP 04] = @TP_04, [TP 05] = @TP_05, [TP 06] = @TP_06, [TP 07] = @TP_07, [TP 08] = @TP_08, [TP 09] = @TP_09, [TP 10] = @TP_10, [TP 11] = @TP_11, [TP 12] = @TP_12, [TP 13] = @TP_13, [TP 14] = @TP_14, [TP 15] = @TP_15, [TP 16] = @TP_16, [Tipo TP 01] = @Tipo_TP_01, [Tipo TP 02] = @Tipo_TP_02, [Tipo TP 03] = @Tipo_TP_03, [Tipo TP 04] = @Tipo_TP_04, [Tipo TP 05] = @Tipo_TP_05, [Tipo TP 06] = @Tipo_TP_06, [Tipo TP 07] = @Tipo_TP_07, [Tipo TP 08] = @Tipo_TP_08, [Tipo TP 09] = @Tipo_TP_09, [Tipo TP 10] = @Tipo_TP_10, [Tipo TP 11] = @Tipo_TP_11, [Tipo TP 12] = @Tipo_TP_12, [Tipo TP 13] = @Tipo_TP_13, [Tipo TP 14] = @Tipo_TP_14, [Tipo TP 15] = @Tipo_TP_15, [Tipo TP 16] = @Tipo_TP_16, [Base Calculo TP 01] = @Base_Calculo_TP_01, [Base Calculo TP 02] = @Base_Calculo_TP_02, [Base Calculo TP 03] = @Base_Calculo_TP_03, [Base Calculo TP 04] = @Base_Calculo_TP_04, [Base Calculo TP 05] = @Base_Calculo_TP_05, [Base Calculo TP 06] = @Base_Calculo_TP_06, [Base Calculo TP 07] = @Base_Calculo_TP_07, [Base Calculo TP 08] = @Base_Calculo_TP_08, [Base Calculo TP 09] = @Base_Calculo_TP_09, [Base Calculo TP 10] = @Base_Calculo_TP_10, [Base Calculo TP 11] = @Base_Calculo_TP_11, [Base Calculo TP 12] = @Base_Calculo_TP_12, [Base Calculo TP 13] = @Base_Calculo_TP_13, [Base Calculo TP 14] = @Base_Calculo_TP_14, [Base Calculo TP 15] = @Base_Calculo_TP_15, [Base Calculo TP 16] = @Base_Calculo_TP_16, [Nº Caixa] = @Nº_Caixa, [Totalizador de Insencao de ICMS] = @Totalizador_de_Insencao_de_ICMS, [Totalizador de Nao Incidencia de ICMS] = @Totalizador_de_Nao_Incidencia_de_ICMS, [Totalizador de Substituicao Tributaria de ICMS] = @Totalizador_de_Substituicao_Tributaria_de_ICMS, [Totalizador de Insencao de ISSQN] = @Totalizador_de_Insencao_de_ISSQN, [Totalizador de Nao Incidencia de ISSQN] = @Totalizador_de_Nao_Incidencia_de_ISSQN, [Totalizador de Substituicao Tributaria de ISSQN] = @Totalizador_de_Substituicao_Tributaria_de_ISSQN, [Totalizador de Descontos em ICMS] = @Totalizador_de_Descontos_em_ICMS, [Totalizador de Descontos em ISSQN] = @Totalizador_de_Descontos_em_ISSQN, [Totalizador de Acrescimos em ICMS] = @Totalizador_de_Acrescimos_em_ICMS, [Totalizador de Acrescimos em ISSQN] = @Totalizador_de_Acrescimos_em_ISSQN, [Totalizador de Cancelamentos em ICMS] = @Totalizador_de_Cancelamentos_em_ICMS, [Totalizador de Cancelamentos em ISSQN] = @Totalizador_de_Cancelamentos_em_ISSQN, [Totalizadores Parciais Nao Sujeitos ao ICMS] = @Totalizadores_Parciais_Nao_Sujeitos_ao_ICMS, [Totalizador de Sangria] = @Totalizador_de_Sangria, [Totalizador de Suprimento] = @Totalizador_de_Suprimento, [Totalizador de Cancelamentos de Nao Fiscais] = @Totalizador_de_Cancelamentos_de_Nao_Fiscais, [Totalizador de Descontos de Nao Fiscais] = @Totalizador_de_Descontos_de_Nao_Fiscais, [Totalizador de Acrescimos de Nao Fiscais] = @Totalizador_de_Acrescimos_de_Nao_Fiscais, [Incidencia Desconto ISSQN] = @Incidencia_Desconto_ISSQN, [Venda Líquida] = @Venda_Líquida
+WHERE [ID] = @ID
 GO
 CREATE PROCEDURE [MapaMesaSelecionaUltimoPedido]
 @Mesa int = NULL
@@ -11760,59 +11851,116 @@ AS
 SELECT MAX([Data/Hora]) AS [Data/Hora] FROM [Movimentação] WHERE [MESA] = @Mesa AND ISNULL([Encerrado], 0) = 0
 GO
 CREATE PROCEDURE [MapaResumo_DeletarDuplicados]
-@Function varchar(255) = NULL
 AS
-SELECT * FROM [Mapa Resumo]
+DELETE FROM [Mapa Resumo]
+WHERE [ID] NOT IN (SELECT x.[ID] FROM (SELECT MIN([ID]) AS [ID] FROM [Mapa Resumo] GROUP BY [Nº Serie ECF], [CRZ], [Data Movimento]) x)
 GO
 CREATE PROCEDURE [MesasAgrupadasSelect]
-@Mesa_Agrupada_1 varchar(255) = NULL
+@Mesa_Agrupada_1 varchar(100) = NULL
 AS
-SELECT * FROM [Mesas Agrupadas]
+SELECT [Mesa Principal], [Mesa Agrupada] FROM [Mesas Agrupadas] WHERE [Mesa Agrupada] = @Mesa_Agrupada_1
 GO
 CREATE PROCEDURE [MIX_MODELO_LOJA_Alinhar]
-@GetRowCellDisplayText varchar(255) = NULL
+@COD_LOJA int = NULL
 AS
-SELECT * FROM [MIX_MODELO_LOJA]
+UPDATE [MIX_MODELO_LOJA] SET [DT_ULTIMA_ATUALIZACAO] = GETDATE(), [Marcar] = 0 WHERE [Código Loja] = @COD_LOJA
 GO
 CREATE PROCEDURE [MIX_MODELO_LOJA_Excluir]
-@Código_Loja int = NULL,
-@COD_LOJA varchar(255) = NULL,
-@ID_MIX varchar(255) = NULL,
-@GRUPO varchar(255) = NULL,
-@SUBGRUPO varchar(255) = NULL,
+@COD_CENTRAL int = NULL,
+@COD_LOJA int = NULL,
+@COD_MODELO varchar(50) = NULL,
+@ID_MIX int = NULL,
+@GRUPO varchar(100) = NULL,
+@SUBGRUPO varchar(100) = NULL,
 @CODPRODUTO float = NULL
 AS
-DELETE FROM [MIX_MODELO_LOJA] WHERE [Código Loja] = @Código_Loja AND [Código Produto] = @CODPRODUTO
+-- unused: @COD_CENTRAL (the mix rows are the same whichever store's register deletes them)
+DELETE FROM [MIX_MODELO_LOJA]
+WHERE ((@ID_MIX IS NOT NULL AND [ID_MIX] = @ID_MIX)
+    OR (@ID_MIX IS NULL AND @COD_LOJA IS NOT NULL AND [Código Loja] = @COD_LOJA)
+    OR (@ID_MIX IS NULL AND @COD_LOJA IS NULL AND [CODIGO_MODELO] = @COD_MODELO))
+  AND (@GRUPO IS NULL OR [GRUPO] = @GRUPO)
+  AND (@SUBGRUPO IS NULL OR [SUBGRUPO] = @SUBGRUPO)
+  AND (@CODPRODUTO IS NULL OR [Código Produto] = @CODPRODUTO)
 GO
 CREATE PROCEDURE [MIX_MODELO_LOJA_Inserir]
-@Código_Loja int = NULL,
-@COD_LOJA varchar(255) = NULL,
-@ID_MIX varchar(255) = NULL,
-@GRUPO varchar(255) = NULL,
-@SUBGRUPO varchar(255) = NULL,
+@COD_CENTRAL int = NULL,
+@COD_LOJA int = NULL,
+@COD_MODELO varchar(50) = NULL,
+@ID_MIX int = NULL,
+@GRUPO varchar(100) = NULL,
+@SUBGRUPO varchar(100) = NULL,
 @CODPRODUTO float = NULL
 AS
-INSERT INTO [MIX_MODELO_LOJA] ([Código Loja], [Código Produto]) VALUES (@Código_Loja, @CODPRODUTO)
+DECLARE @Loja int, @Modelo varchar(50), @Mix int
+SET @Mix = @ID_MIX
+IF @Mix IS NOT NULL
+    SELECT TOP 1 @Loja = [Código Loja], @Modelo = [CODIGO_MODELO] FROM [MIX_MODELO_LOJA] WHERE [ID_MIX] = @Mix
+ELSE
+BEGIN
+    SET @Loja = @COD_LOJA
+    SET @Modelo = CASE WHEN @COD_LOJA IS NULL THEN @COD_MODELO END
+    SELECT TOP 1 @Mix = [ID_MIX] FROM [MIX_MODELO_LOJA]
+    WHERE [ID_MIX] IS NOT NULL AND ((@Loja IS NOT NULL AND [Código Loja] = @Loja) OR (@Loja IS NULL AND [CODIGO_MODELO] = @Modelo))
+    IF @Mix IS NULL AND @Loja IS NOT NULL SELECT @Mix = [ID_MIX] FROM [Lojas] WHERE [Código Loja] = @Loja
+    IF @Mix IS NULL SELECT @Mix = ISNULL(MAX([ID_MIX]), 0) + 1 FROM [MIX_MODELO_LOJA]
+END
+INSERT INTO [MIX_MODELO_LOJA] ([ID_MIX], [Código Loja], [CODIGO_MODELO], [GRUPO], [SUBGRUPO], [Código Produto], [DT_ULTIMA_ATUALIZACAO], [Marcar])
+SELECT @Mix, @Loja, @Modelo, e.[Grupo], e.[Subgrupo], e.[Código Produto], GETDATE(), 1
+FROM [Estoque] e
+WHERE e.[Loja] = @COD_CENTRAL
+  AND ((@GRUPO IS NOT NULL AND e.[Grupo] = @GRUPO)
+    OR (@SUBGRUPO IS NOT NULL AND e.[Subgrupo] = @SUBGRUPO)
+    OR (@CODPRODUTO IS NOT NULL AND e.[Código Produto] = @CODPRODUTO))
+  AND NOT EXISTS (SELECT 1 FROM [MIX_MODELO_LOJA] m WHERE m.[ID_MIX] = @Mix AND m.[Código Produto] = e.[Código Produto])
+IF @Loja IS NOT NULL UPDATE [Lojas] SET [ID_MIX] = @Mix WHERE [Código Loja] = @Loja
+SELECT @Mix AS [ID_MIX]
 GO
 CREATE PROCEDURE [MIX_MODELO_LOJA_Limpar]
-@Código_Loja int = NULL,
-@COD_LOJA varchar(255) = NULL,
-@COD_MODELO varchar(255) = NULL
+@COD_CENTRAL int = NULL,
+@COD_LOJA int = NULL,
+@COD_MODELO varchar(50) = NULL
 AS
-SELECT * FROM [MIX_MODELO_LOJA] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja) AND (@COD_MODELO IS NULL OR [CODIGO_MODELO] = @COD_MODELO)
+DECLARE @Mix int
+SELECT @Mix = [ID_MIX] FROM [Lojas] WHERE [Código Loja] = @COD_LOJA
+IF @Mix IS NULL SELECT TOP 1 @Mix = [ID_MIX] FROM [MIX_MODELO_LOJA] WHERE [Código Loja] = @COD_LOJA AND [ID_MIX] IS NOT NULL
+IF @Mix IS NULL SELECT @Mix = ISNULL(MAX([ID_MIX]), 0) + 1 FROM [MIX_MODELO_LOJA]
+DELETE FROM [MIX_MODELO_LOJA] WHERE [Código Loja] = @COD_LOJA
+INSERT INTO [MIX_MODELO_LOJA] ([ID_MIX], [Código Loja], [CODIGO_MODELO], [GRUPO], [SUBGRUPO], [Código Produto], [DT_ULTIMA_ATUALIZACAO], [Marcar])
+SELECT @Mix, @COD_LOJA, NULL, m.[GRUPO], m.[SUBGRUPO], m.[Código Produto], GETDATE(), 1
+FROM [MIX_MODELO_LOJA] m
+WHERE m.[CODIGO_MODELO] = @COD_MODELO AND m.[Código Loja] IS NULL
+  AND EXISTS (SELECT 1 FROM [Estoque] e WHERE e.[Loja] = @COD_CENTRAL AND e.[Código Produto] = m.[Código Produto])
+UPDATE [Lojas] SET [ID_MIX] = @Mix WHERE [Código Loja] = @COD_LOJA
 GO
 CREATE PROCEDURE [MIX_MODELO_LOJA_Listar]
-@Código_Loja int = NULL,
-@COD_LOJA varchar(255) = NULL
+@COD_CENTRAL int = NULL,
+@COD_LOJA int = NULL,
+@COD_MODELO varchar(50) = NULL
 AS
-SELECT * FROM [MIX_MODELO_LOJA] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT m.[ID_MIX], m.[GRUPO], m.[SUBGRUPO], m.[Código Produto], e.[Nome Produto], e.[Preço Venda], e.[Unidade]
+FROM [MIX_MODELO_LOJA] m
+LEFT JOIN [Estoque] e ON e.[Código Produto] = m.[Código Produto] AND e.[Loja] = @COD_CENTRAL
+WHERE (@COD_LOJA IS NOT NULL AND m.[Código Loja] = @COD_LOJA)
+   OR (@COD_LOJA IS NULL AND m.[CODIGO_MODELO] = @COD_MODELO AND m.[Código Loja] IS NULL)
+ORDER BY m.[GRUPO], m.[SUBGRUPO], e.[Nome Produto]
 GO
 CREATE PROCEDURE [MIX_MODELO_LOJA_Replicar]
-@Código_Loja int = NULL,
-@COD_LOJA varchar(255) = NULL,
-@COD_LOJA_REPLICADA varchar(255) = NULL
+@COD_CENTRAL int = NULL,
+@COD_LOJA int = NULL,
+@COD_LOJA_REPLICADA int = NULL
 AS
-SELECT * FROM [MIX_MODELO_LOJA] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+DECLARE @Mix int
+SELECT @Mix = [ID_MIX] FROM [Lojas] WHERE [Código Loja] = @COD_LOJA
+IF @Mix IS NULL SELECT TOP 1 @Mix = [ID_MIX] FROM [MIX_MODELO_LOJA] WHERE [Código Loja] = @COD_LOJA AND [ID_MIX] IS NOT NULL
+IF @Mix IS NULL SELECT @Mix = ISNULL(MAX([ID_MIX]), 0) + 1 FROM [MIX_MODELO_LOJA]
+DELETE FROM [MIX_MODELO_LOJA] WHERE [Código Loja] = @COD_LOJA
+INSERT INTO [MIX_MODELO_LOJA] ([ID_MIX], [Código Loja], [CODIGO_MODELO], [GRUPO], [SUBGRUPO], [Código Produto], [DT_ULTIMA_ATUALIZACAO], [Marcar])
+SELECT @Mix, @COD_LOJA, NULL, m.[GRUPO], m.[SUBGRUPO], m.[Código Produto], GETDATE(), 1
+FROM [MIX_MODELO_LOJA] m
+WHERE m.[Código Loja] = @COD_LOJA_REPLICADA
+  AND EXISTS (SELECT 1 FROM [Estoque] e WHERE e.[Loja] = @COD_CENTRAL AND e.[Código Produto] = m.[Código Produto])
+UPDATE [Lojas] SET [ID_MIX] = @Mix WHERE [Código Loja] = @COD_LOJA
 GO
 CREATE PROCEDURE [Modelo_Loja_Carrega_Grade]
 AS
@@ -11828,13 +11976,19 @@ CREATE PROCEDURE [Modelo_Loja_Filtra_Grade]
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Modelo_Loja]
+WHERE (@Pesquisa = 'Modelo da Loja' AND [MODELOLOJA] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Descrição' AND [Descricao] LIKE @BuscaRapida)
+ORDER BY [MODELOLOJA]
 GO
 CREATE PROCEDURE [Modelo_Loja_Insert]
-@Nome varchar(255) = NULL,
+@Nome varchar(50) = NULL,
 @Desc varchar(255) = NULL,
-@Operador varchar(255) = NULL
+@Operador varchar(100) = NULL
 AS
-INSERT INTO [Modelo_Loja] ([Operador]) VALUES (@Operador)
+DECLARE @Codigo int
+SELECT @Codigo = ISNULL(MAX([Codigo]), 0) + 1 FROM [Modelo_Loja]
+INSERT INTO [Modelo_Loja] ([Id_ModeloLoja], [Codigo], [MODELOLOJA], [Descricao], [Operador], [DT_ATUALIZACAO])
+VALUES (CONVERT(varchar(50), @Codigo), @Codigo, @Nome, @Desc, @Operador, GETDATE())
 GO
 CREATE PROCEDURE [Modelo_Loja_Seleciona_Modelo]
 AS
@@ -11855,22 +12009,24 @@ SELECT * FROM [Modelo_Loja]
 GO
 CREATE PROCEDURE [Modelo_Loja_Update]
 @Codigo int = NULL,
-@Nome varchar(255) = NULL,
+@Nome varchar(50) = NULL,
 @Desc varchar(255) = NULL,
-@Operador varchar(255) = NULL
+@Operador varchar(100) = NULL
 AS
-UPDATE [Modelo_Loja] SET [Operador] = @Operador WHERE [Codigo] = @Codigo
+UPDATE [Modelo_Loja] SET [MODELOLOJA] = @Nome, [Descricao] = @Desc, [Operador] = @Operador, [DT_ATUALIZACAO] = GETDATE() WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Modo_Preparo_Insert]
-@CodigoComposto decimal(18,4) = NULL,
-@Loja int = NULL
+@CodigoComposto float = NULL,
+@Loja int = NULL,
+@Modo_Preparo varchar(max) = NULL
 AS
-INSERT INTO [Modo Preparo] ([Loja]) VALUES (@Loja)
+INSERT INTO [Modo Preparo] ([Código Produto], [Loja], [Modo Preparo]) VALUES (@CodigoComposto, @Loja, @Modo_Preparo)
 GO
 CREATE PROCEDURE [Modo_Preparo_Select]
-@Codigo decimal(18,4) = NULL
+@Codigo float = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Modo Preparo]
+SELECT [Modo Preparo], [Código Produto], [Loja] FROM [Modo Preparo] WHERE [Código Produto] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Monitor_Numero_ID]
 AS
@@ -12000,11 +12156,11 @@ AS
 DELETE FROM [Movimentação] WHERE ([MESA] = @MESA OR @MESA = 0) AND [Terminal] = @Terminal AND ([Encerrado] = 0 OR [Encerrado] IS NULL)
 GO
 CREATE PROCEDURE [Movimentacao_Desencerra_Pedido]
-@p1 decimal(18,4) = NULL,
+@Mesa int = NULL,
 @Terminal int = NULL,
 @Impresso bit = NULL
 AS
-SELECT * FROM [Movimentação]
+UPDATE [Movimentação] SET [Encerrado] = 0, [Terminal] = @Terminal, [Impresso] = @Impresso WHERE [MESA] = @Mesa AND [Encerrado] = 1
 GO
 CREATE PROCEDURE [Movimentacao_Seleciona_Agrupada_Principal]
 @Mesa int = NULL
@@ -12012,10 +12168,14 @@ AS
 SELECT [Mesa Principal] FROM [Mesas Agrupadas] WHERE [Mesa Agrupada] = @Mesa
 GO
 CREATE PROCEDURE [Movimentacao_Seleciona_Cancela_F8_ECFR]
-@arzMesa decimal(18,4) = NULL,
-@p2 varchar(255) = NULL
+@Mesa int = NULL,
+@Contador_Inteiros int = NULL,
+@Encerrado bit = NULL
 AS
-SELECT * FROM [Movimentação]
+SELECT [Código Produto], [Quantidade], [Preço], [Nome Produto], [Contador Inteiros], [Contador Unico]
+FROM [Movimentação]
+WHERE [MESA] = @Mesa AND ISNULL([Contador Inteiros], 0) > ISNULL(@Contador_Inteiros, 0) AND ISNULL([Encerrado], 0) = ISNULL(@Encerrado, 0) AND ISNULL([ItemCancelado], 0) = 0
+ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [Movimentacao_Seleciona_Maximo_Contador_Inteiros]
 @Mesa int = NULL
@@ -12023,9 +12183,12 @@ AS
 SELECT ISNULL(MAX([Contador Inteiros]), 0) AS [Contador] FROM [Movimentação] WHERE [MESA] = @Mesa
 GO
 CREATE PROCEDURE [Movimentacao_Tem_Movimento]
-@p1 decimal(18,4) = NULL
+@Mesa int = NULL,
+@Encerrado bit = NULL
 AS
-SELECT * FROM [Movimentação]
+SELECT COUNT(*) AS [Contador], MAX([Numero Sequencia]) AS [Numero Sequencia]
+FROM [Movimentação]
+WHERE [MESA] = @Mesa AND ISNULL([Encerrado], 0) = ISNULL(@Encerrado, 0)
 GO
 CREATE PROCEDURE [MovimentaçãoEncerraPedido]
 @Mesa_1 int = NULL,
@@ -12036,23 +12199,32 @@ GO
 CREATE PROCEDURE [MovimentaçãoEntregarMesa]
 @MESA int = NULL,
 @Terminal int = NULL,
-@MesaEntrega decimal(18,4) = NULL
+@MesaEntrega int = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
+UPDATE [Movimentação] SET [Mesa Antes Tranferencia] = [MESA], [MESA] = @MesaEntrega, [Terminal] = @Terminal WHERE [MESA] = @MESA
 GO
 CREATE PROCEDURE [MovimentaçãoProdutosFiscal_Select_GECF]
-@NSU_GECF decimal(18,4) = NULL,
-@ordenacaoProdutos decimal(18,4) = NULL,
+@NSU_GECF varchar(100) = NULL,
+@ordenacaoProdutos int = NULL,
 @loja int = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@loja IS NULL OR [loja] = @loja)
+-- a G-ECF sale's items carry its NSU as their order number
+SELECT * FROM [Movimentação]
+WHERE [numPedido] = @NSU_GECF AND (@loja IS NULL OR [loja] = @loja) AND ISNULL([ItemCancelado], 0) = 0
+ORDER BY CASE @ordenacaoProdutos WHEN 2 THEN [Código Produto] ELSE 0 END,
+         CASE @ordenacaoProdutos WHEN 3 THEN [Nome Produto] ELSE '' END,
+         [Contador Unico]
 GO
 CREATE PROCEDURE [MovimentaçãoProdutosFiscal_Select_Mesa]
 @MESA int = NULL,
-@p2 decimal(18,4) = NULL,
-@ClassesSelleRioNet varchar(255) = NULL
+@ordenacaoProdutos int = NULL,
+@loja int = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
+SELECT * FROM [Movimentação]
+WHERE [MESA] = @MESA AND (@loja IS NULL OR [loja] = @loja) AND ISNULL([ItemCancelado], 0) = 0
+ORDER BY CASE @ordenacaoProdutos WHEN 2 THEN [Código Produto] ELSE 0 END,
+         CASE @ordenacaoProdutos WHEN 3 THEN [Nome Produto] ELSE '' END,
+         [Contador Unico]
 GO
 CREATE PROCEDURE [MovimentaçãoSelecionaProdutoComandaX64]
 @MESA int = NULL
@@ -12060,11 +12232,15 @@ AS
 SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
 GO
 CREATE PROCEDURE [MovimentaçãoSelecionaProdutoLista]
-@Auxiliar decimal(18,4) = NULL,
-@p2 decimal(18,4) = NULL,
+@Mesa int = NULL,
+@Encerrado int = NULL,
 @loja int = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@loja IS NULL OR [loja] = @loja)
+-- @Encerrado: 1 the items already closed, 0 those still open, any other value all of them
+SELECT * FROM [Movimentação]
+WHERE [MESA] = @Mesa AND (@loja IS NULL OR [loja] = @loja)
+  AND (@Encerrado NOT IN (0, 1) OR ISNULL([Encerrado], 0) = @Encerrado)
+ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [MovimentaçãoSelecionaTudoMesa]
 @MESA int = NULL
@@ -12078,34 +12254,60 @@ UPDATE [Lojas] SET [Num_NFe_Atual] = ISNULL(CAST([Num_NFe_Atual] AS int), 0) + 1
 SELECT CAST([Num_NFe_Atual] AS int) AS [NUM_NFE_ATUAL] FROM [Lojas] WHERE [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [NFe_InserirClienteZero]
-@Nome_Cliente varchar(255) = NULL
+@Nome_Cliente varchar(100) = NULL,
+@Logradouro varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@UF varchar(2) = NULL,
+@CEP varchar(10) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@Email varchar(255) = NULL,
+@Loja int = NULL,
+@CNPJ varchar(20) = NULL,
+@Inscricao_Estadual varchar(20) = NULL,
+@Numero int = NULL,
+@IBGE_Municipio decimal(18,4) = NULL,
+@IBGE_UF varchar(2) = NULL
 AS
-SELECT * FROM [NFe]
+DECLARE @Juridica int
+SET @Juridica = CASE WHEN LEN(REPLACE(REPLACE(REPLACE(ISNULL(@CNPJ, ''), '.', ''), '-', ''), '/', '')) > 11 THEN 1 ELSE 0 END
+DELETE FROM [Clientes] WHERE [Código Cliente] = 0 AND [Loja] = @Loja
+INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Endereço], [Logradouro], [Bairro], [Cidade], [Estado], [UF], [CEP], [DDD], [Telefone], [Fax], [e-mail], [CNPJ], [CGC], [CPF], [Tipo_Pessoa], [Inscrição Estadual], [Numero], [IBGE Municipio], [IBGE UF])
+VALUES (0, @Loja, @Nome_Cliente, @Logradouro, @Logradouro, @Bairro, @Cidade, @UF, @UF, @CEP, @DDD, @Telefone, @Fax, @Email, @CNPJ,
+        CASE WHEN @Juridica = 1 THEN @CNPJ END, CASE WHEN @Juridica = 0 THEN @CNPJ END, @Juridica, @Inscricao_Estadual, @Numero, @IBGE_Municipio, @IBGE_UF)
+SELECT * FROM [Clientes] WHERE [Código Cliente] = 0 AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [NFe_LISTAR_ITENS_PAGAMENTO]
 AS
 SELECT * FROM [NFe]
 GO
 CREATE PROCEDURE [NFE_ObterCuponsParaReferenciar]
-@DataInicial varchar(255) = NULL,
-@DataFinal varchar(255) = NULL,
+@DataInicial datetime = NULL,
+@DataFinal datetime = NULL,
 @CodigoCliente int = NULL,
 @COO int = NULL,
-@CpfCnpj varchar(255) = NULL
+@CpfCnpj varchar(20) = NULL
 AS
-SELECT * FROM [NFe] WHERE (@CodigoCliente IS NULL OR [Código Cliente] = @CodigoCliente) AND [Data Movimento ECF] BETWEEN @DataInicial AND @DataFinal
+SELECT * FROM [NFe]
+WHERE (@CodigoCliente IS NULL OR [Código Cliente] = @CodigoCliente)
+  AND (@DataInicial IS NULL OR [Data Movimento ECF] >= @DataInicial)
+  AND (@DataFinal IS NULL OR [Data Movimento ECF] <= @DataFinal)
+  AND (@COO IS NULL OR [COO] = @COO)
+  AND (@CpfCnpj IS NULL OR [CPF] = @CpfCnpj OR [CNPJ] = @CpfCnpj)
 GO
 CREATE PROCEDURE [NFE_ObterItensCompletosCuponsParaReferenciar]
-@NumeroCupom varchar(255) = NULL,
+@NumeroCupom int = NULL,
 @DataMovimento datetime = NULL
 AS
-SELECT * FROM [NFe]
+SELECT * FROM [NFe] WHERE [COO] = @NumeroCupom AND CONVERT(date, [Data Movimento ECF]) = CONVERT(date, @DataMovimento)
 GO
 CREATE PROCEDURE [NFE_ObterItensCuponsParaReferenciar]
-@NumeroCupom varchar(255) = NULL,
+@NumeroCupom int = NULL,
 @DataMovimento datetime = NULL
 AS
-SELECT * FROM [NFe]
+SELECT * FROM [NFe] WHERE [COO] = @NumeroCupom AND CONVERT(date, [Data Movimento ECF]) = CONVERT(date, @DataMovimento)
 GO
 CREATE PROCEDURE [NFe_Referenciada_Insert]
 @numeroNfeOriginal bigint = NULL,
@@ -14229,7 +14431,10 @@ CREATE PROCEDURE [Muda_Situacao_Mesa]
 @CooConferenciaConta_3 varchar(50) = NULL,
 @NumeroSerieECFConferenciaConta_4 varchar(100) = NULL
 AS
-UPDATE [Movimentação] SET [Situação] = @Situacao_1 WHERE [Mesa] = @Mesa_2
+UPDATE [Movimentação] SET [Situação] = @Situacao_1,
+  [CooConferenciaConta] = CASE WHEN ISNULL(@CooConferenciaConta_3, '') = '' THEN NULL ELSE @CooConferenciaConta_3 END,
+  [NumeroSerieECFConferenciaConta] = @NumeroSerieECFConferenciaConta_4
+WHERE [Mesa] = @Mesa_2
 GO
 CREATE PROCEDURE [Seleciona_Sequencia_Mesa]
 @Mesa int = NULL
