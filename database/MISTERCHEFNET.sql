@@ -5529,7 +5529,8 @@ CREATE TABLE [PRODUTO_NUMIDENT] (
 [Loja] int NULL,
 [COD_IDENT] int NULL,
 [DT_ATUALIZACAO] datetime NULL,
-[ESTOQUE] decimal(18,4) NULL
+[ESTOQUE] decimal(18,4) NULL,
+[OPERADOR] varchar(100) NULL
 )
 GO
 CREATE TABLE [ProdutoHappyHour] (
@@ -12522,9 +12523,9 @@ FROM [ORCAMENTO] WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND [Código Loja] = @L
 GO
 CREATE PROCEDURE [P_AtualizarDadosProduto]
 @codigoProduto float = NULL,
-@codigoNCM varchar(255) = NULL
+@codigoNCM varchar(20) = NULL
 AS
-SELECT * FROM [Produto] WHERE (@codigoProduto IS NULL OR [Código Produto] = @codigoProduto)
+UPDATE [Estoque] SET [COD_NCM] = @codigoNCM WHERE [Código Produto] = @codigoProduto
 GO
 CREATE PROCEDURE [P_Inserir_EcfLogLocal]
 @AcrescimoSubtotal decimal(18,4) = NULL,
@@ -12659,15 +12660,19 @@ AS
 SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@NUMERO_NF IS NULL OR [NUMERO_NF] = @NUMERO_NF) AND [Data Movimento ECF] BETWEEN @Entrega AND @Emissao
 GO
 CREATE PROCEDURE [PEDIDO_EXCLUIR_ITEM]
-@Código int = NULL,
-@Loja int = NULL,
-@LinhaSelecionada decimal(18,4) = NULL,
-@LinhaSelecionada2 decimal(18,4) = NULL,
-@LinhaSelecionada3 decimal(18,4) = NULL,
-@Config_Vendas_Baixar_Estoque_OnLine bit = NULL,
-@LinhaSelecionada4 varchar(255) = NULL
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@SEQ_ITEM_PEDIDO int = NULL,
+@ID_PRODUTO float = NULL,
+@QUANTIDADE decimal(18,4) = NULL,
+@Baixar_Estoque_OnLine bit = NULL,
+@ESTOQUE_ONLINE bit = NULL
 AS
-DELETE FROM [pedido] WHERE [Código] = @Código AND [Loja] = @Loja
+UPDATE [pedido_item] SET [STATUS] = 1, [DT_ATUALIZACAO] = GETDATE()
+WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] = @SEQ_ITEM_PEDIDO AND [ID_PRODUTO] = @ID_PRODUTO
+IF @Baixar_Estoque_OnLine = 1 AND @ESTOQUE_ONLINE = 1
+    UPDATE [Estoque] SET [Quantidade Estoque] = ISNULL([Quantidade Estoque], 0) + @QUANTIDADE WHERE [Código Produto] = @ID_PRODUTO AND [Loja] = @ID_LOJA
+SELECT @SEQ_ITEM_PEDIDO AS [SEQ_ITEM_PEDIDO]
 GO
 CREATE PROCEDURE [PEDIDO_HISTORICO_Listar]
 @Código int = NULL,
@@ -12676,57 +12681,108 @@ AS
 SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [PEDIDO_INSERT]
-@Loja int = NULL,
-@Código_Cliente int = NULL,
-@PedidoAtual varchar(255) = NULL,
-@p4 decimal(18,4) = NULL,
-@p5 decimal(18,4) = NULL,
-@datatemp varchar(255) = NULL
+@ID_LOJA int = NULL,
+@ID_CLIENTE int = NULL,
+@STATUS int = NULL,
+@ID_ORCAMENTO int = NULL,
+@ID_PEDIDO_ORIGEM int = NULL,
+@DT_ENTREGA datetime = NULL,
+@ENT_CEP varchar(10) = NULL,
+@ENT_LOGRADOURO varchar(100) = NULL,
+@ENT_BAIRRO varchar(100) = NULL,
+@ENT_NUMERO varchar(100) = NULL,
+@ENT_COMPLEMENTO varchar(255) = NULL,
+@ENT_CIDADE varchar(100) = NULL,
+@ENT_UF varchar(100) = NULL,
+@OBSERVACAO varchar(255) = NULL,
+@DT_RETORNO_PREVISTO datetime = NULL,
+@OPERADOR varchar(100) = NULL,
+@FLG_RETIRADA int = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [pedido] ([Loja], [Código Cliente]) VALUES (@Loja, @Código_Cliente)
+DECLARE @ID_PEDIDO int
+SELECT @ID_PEDIDO = ISNULL(MAX([ID_PEDIDO]), 0) + 1 FROM [pedido] WHERE [ID_LOJA] = @ID_LOJA
+INSERT INTO [pedido] ([ID_PEDIDO], [ID_LOJA], [Loja], [Código Loja], [ID_CLIENTE], [Código Cliente], [NM_CLIENTE], [DOCUMENTO_CLIENTE],
+  [DDD_TELEFONE_CLIENTE], [TELEFONE_CLIENTE], [DDD_CELULAR], [TELEFONE_CELULAR], [DDD_COMERCIAL], [TELEFONE_COMERCIAL],
+  [STATUS], [STATUS_FINAL], [ID_ORCAMENTO], [ID_PEDIDO_ORIGEM], [DT_ENTREGA], [ENT_CEP], [ENT_LOGRADOURO], [ENT_BAIRRO], [ENT_NUMERO],
+  [ENT_COMPLEMENTO], [ENT_CIDADE], [ENT_UF], [OBSERVACAO], [DT_RETORNO_PREVISTO], [OPERADOR], [FLG_RETIRADA], [GuidVenda],
+  [TOTAL_MERCADORIAS], [Subtotal], [DESPESA_SERVICO], [Desconto], [TOTAL], [FATURA_DATA_ATUAL], [FLG_ECF], [DT_CRIACAO], [DT_ATUALIZACAO], [DT_ALTERACAO])
+SELECT @ID_PEDIDO, @ID_LOJA, @ID_LOJA, @ID_LOJA, @ID_CLIENTE, @ID_CLIENTE, c.[Nome Cliente], ISNULL(c.[CPF], c.[CGC]),
+  c.[DDD], c.[Telefone], c.[DDD_Celular], c.[Telefone_Celular], c.[DDD_Comercial], c.[Telefone_comercial],
+  @STATUS, @STATUS, @ID_ORCAMENTO, @ID_PEDIDO_ORIGEM, @DT_ENTREGA, @ENT_CEP, @ENT_LOGRADOURO, @ENT_BAIRRO, @ENT_NUMERO,
+  @ENT_COMPLEMENTO, @ENT_CIDADE, @ENT_UF, @OBSERVACAO, @DT_RETORNO_PREVISTO, @OPERADOR, CASE WHEN ISNULL(@FLG_RETIRADA, 0) <> 0 THEN 1 ELSE 0 END, @GuidVenda,
+  0, 0, 0, 0, 0, 0, 0, GETDATE(), GETDATE(), GETDATE()
+FROM (SELECT 1 AS [um]) u LEFT JOIN [Clientes] c ON c.[Código Cliente] = @ID_CLIENTE AND c.[Loja] = @ID_LOJA
+SELECT @ID_PEDIDO AS [ID_PEDIDO]
 GO
 CREATE PROCEDURE [PEDIDO_ITEM_ESTOQUE]
-@numeroFechamento decimal(18,4) = NULL,
+@NumeroFechamento int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [pedido_item] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+UPDATE [pedido_item] SET [BAIXOU_ESTOQUE] = 1, [Nº Fechamento] = @NumeroFechamento
+WHERE [ID_LOJA] = @Loja AND ISNULL([BAIXOU_ESTOQUE], 0) = 0 AND ISNULL([STATUS], 0) = 0
+  AND [ID_PEDIDO] IN (SELECT p.[ID_PEDIDO] FROM [pedido] p WHERE p.[ID_LOJA] = @Loja AND p.[Nº Fechamento] = @NumeroFechamento)
 GO
 CREATE PROCEDURE [PEDIDO_ITEM_INSERT]
-@Código int = NULL,
-@PedidoAtual decimal(18,4) = NULL,
-@Código_Produto float = NULL,
-@ItemAtual decimal(18,4) = NULL,
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@ID_PRODUTO float = NULL,
+@QUANTIDADE decimal(18,4) = NULL,
 @DESCONTO_ITEM decimal(18,4) = NULL,
 @DescontoSocioTorcedor decimal(18,4) = NULL,
-@OPERADOR varchar(255) = NULL,
-@ItemAtual2 decimal(18,4) = NULL,
-@Config_Vendas_Baixar_Estoque_OnLine bit = NULL,
-@BaixaEstoqueOnLine bit = NULL,
-@ItemAtual3 varchar(255) = NULL,
-@PedidoAtual2 varchar(255) = NULL
+@OPERADOR varchar(100) = NULL,
+@ID_TIPO_NOTA int = NULL,
+@Baixar_Estoque_OnLine bit = NULL,
+@ESTOQUE_ONLINE bit = NULL,
+@GuidNfe varchar(50) = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [pedido_item] ([Código], [Código Produto], [DESCONTO_ITEM], [DescontoSocioTorcedor], [OPERADOR]) VALUES (@Código, @Código_Produto, @DESCONTO_ITEM, @DescontoSocioTorcedor, @OPERADOR)
+DECLARE @SEQ int, @Baixa bit
+SELECT @SEQ = ISNULL(MAX([SEQ_ITEM_PEDIDO]), 0) + 1 FROM [pedido_item] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA
+SET @Baixa = CASE WHEN @Baixar_Estoque_OnLine = 1 AND @ESTOQUE_ONLINE = 1 THEN 1 ELSE 0 END
+INSERT INTO [pedido_item] ([ID_PEDIDO], [ID_LOJA], [Loja], [Código Loja], [SEQ_ITEM_PEDIDO], [ID_PRODUTO], [Código Produto], [ID_PRODUTO_IMPRESSAO], [NM_PRODUTO], [nome produto],
+  [Quantidade], [PRECO], [DESCONTO_ITEM], [DESCONTO_PEDIDO], [DescontoSocioTorcedor], [SUBTOTAL], [TOTAL], [ID_TIPO_NOTA], [STATUS],
+  [PERMITE_NUMIDENTIFICACAO], [BAIXOU_ESTOQUE], [ESTOQUE ONLINE], [OPERADOR], [GuidNfe], [GuidVenda], [DT_CRIACAO], [DT_ATUALIZACAO])
+SELECT @ID_PEDIDO, @ID_LOJA, @ID_LOJA, @ID_LOJA, @SEQ, @ID_PRODUTO, @ID_PRODUTO, @ID_PRODUTO, e.[Nome Produto], e.[Nome Produto],
+  @QUANTIDADE, ISNULL(e.[Preço Venda], 0), ISNULL(@DESCONTO_ITEM, 0), 0, ISNULL(@DescontoSocioTorcedor, 0),
+  @QUANTIDADE * ISNULL(e.[Preço Venda], 0), @QUANTIDADE * ISNULL(e.[Preço Venda], 0) - ISNULL(@DESCONTO_ITEM, 0) - ISNULL(@DescontoSocioTorcedor, 0),
+  @ID_TIPO_NOTA, 0, ISNULL(e.[PERMITE_NUMIDENTIFICACAO], 0), @Baixa, ISNULL(@ESTOQUE_ONLINE, 0), @OPERADOR, @GuidNfe, @GuidVenda, GETDATE(), GETDATE()
+FROM (SELECT 1 AS [um]) u LEFT JOIN [Estoque] e ON e.[Código Produto] = @ID_PRODUTO AND e.[Loja] = @ID_LOJA
+IF @Baixa = 1
+    UPDATE [Estoque] SET [Quantidade Estoque] = ISNULL([Quantidade Estoque], 0) - @QUANTIDADE WHERE [Código Produto] = @ID_PRODUTO AND [Loja] = @ID_LOJA
+SELECT @SEQ AS [SEQ_ITEM_PEDIDO]
 GO
 CREATE PROCEDURE [PEDIDO_ITEM_Listar]
-@Código int = NULL,
-@Código_Loja int = NULL,
-@SERVICO varchar(255) = NULL,
-@IDENTIFICADORES varchar(255) = NULL
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@SERVICO bit = 0,
+@IDENTIFICADORES bit = 0
 AS
-SELECT * FROM [pedido_item] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT i.* FROM [pedido_item] i
+LEFT JOIN [Estoque] e ON e.[Código Produto] = i.[ID_PRODUTO] AND e.[Loja] = i.[ID_LOJA]
+WHERE i.[ID_PEDIDO] = @ID_PEDIDO AND i.[ID_LOJA] = @ID_LOJA
+  AND (ISNULL(@SERVICO, 0) = 0 OR e.[TIPO_ITEM] = '09')
+  AND (ISNULL(@IDENTIFICADORES, 0) = 0 OR ISNULL(i.[PERMITE_NUMIDENTIFICACAO], 0) = 1)
+ORDER BY i.[SEQ_ITEM_PEDIDO]
 GO
 CREATE PROCEDURE [PEDIDO_Listar]
-@Código int = NULL,
-@codigoPedido varchar(255) = NULL,
-@Código_Loja int = NULL
-AS
-SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
-GO
-CREATE PROCEDURE [PEDIDO_LISTAR_ITENS_BAIXA_ESTOQUE]
-@p1 varchar(255) = NULL,
-@NumeroFechamento varchar(255) = NULL
+@ID_PEDIDO int = NULL,
+@ID_DAV int = NULL,
+@ID_LOJA int = NULL
 AS
 SELECT * FROM [pedido]
+WHERE [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL
+  AND ((@ID_PEDIDO IS NOT NULL AND [ID_PEDIDO] = @ID_PEDIDO) OR (@ID_PEDIDO IS NULL AND [ID_DAV] = @ID_DAV))
+GO
+CREATE PROCEDURE [PEDIDO_LISTAR_ITENS_BAIXA_ESTOQUE]
+@Loja int = NULL,
+@NumeroFechamento int = NULL
+AS
+SELECT i.[ID_PEDIDO], i.[SEQ_ITEM_PEDIDO], i.[Código Produto], i.[Quantidade], i.[Nº Terminal], i.[Local Impressão]
+FROM [pedido_item] i
+INNER JOIN [pedido] p ON p.[ID_PEDIDO] = i.[ID_PEDIDO] AND p.[ID_LOJA] = i.[ID_LOJA]
+WHERE i.[ID_LOJA] = @Loja AND p.[Nº Fechamento] = @NumeroFechamento
+  AND ISNULL(i.[BAIXOU_ESTOQUE], 0) = 0 AND ISNULL(i.[STATUS], 0) = 0
 GO
 CREATE PROCEDURE [PEDIDO_LISTAR_ITENS_PAGAMENTO]
 @Mesa int = NULL
@@ -12734,22 +12790,22 @@ AS
 SELECT * FROM [pedido] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa)
 GO
 CREATE PROCEDURE [PEDIDO_NF_Inserir]
-@CodigoPedido varchar(255) = NULL,
+@ID_PEDIDO int = NULL,
 @Código_Loja int = NULL,
 @NUMERO_NF int = NULL,
 @ID_TIPO_NOTA int = NULL,
-@OPERADOR varchar(255) = NULL,
-@GuidNfe varchar(255) = NULL,
-@null varchar(255) = NULL,
-@GuidVenda varchar(255) = NULL
+@OPERADOR varchar(100) = NULL,
+@GuidNfe varchar(50) = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [pedido_nf] ([Código Loja], [NUMERO_NF], [ID_TIPO_NOTA], [OPERADOR], [GuidNfe], [GuidVenda]) VALUES (@Código_Loja, @NUMERO_NF, @ID_TIPO_NOTA, @OPERADOR, @GuidNfe, @GuidVenda)
+INSERT INTO [pedido_nf] ([ID_PEDIDO], [Código Loja], [NUMERO_NF], [ID_TIPO_NOTA], [OPERADOR], [GuidNfe], [GuidVenda], [DT_ATUALIZACAO])
+VALUES (@ID_PEDIDO, @Código_Loja, @NUMERO_NF, @ID_TIPO_NOTA, @OPERADOR, @GuidNfe, @GuidVenda, GETDATE())
 GO
 CREATE PROCEDURE [PEDIDO_NF_Listar]
-@codigoPedido varchar(255) = NULL,
-@Código_Loja int = NULL
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL
 AS
-SELECT * FROM [pedido_nf] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT * FROM [pedido_nf] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [Código Loja] = @ID_LOJA
 GO
 CREATE PROCEDURE [PEDIDO_NUMIDENT_Existe]
 @ID_IDENT int = NULL
@@ -12828,13 +12884,25 @@ AS
 SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [PEDIDO_TOTAIS]
-@Código int = NULL,
-@pedidoLOAD decimal(18,4) = NULL,
-@pedidoLOAD2 bit = NULL,
-@p4 decimal(18,4) = NULL,
-@tipoTaxa varchar(255) = NULL
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@FLG_RETIRADA bit = NULL,
+@TIPO_DESPESA int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código)
+DECLARE @Mercadorias decimal(18,4), @Desconto decimal(18,4), @Quantidade decimal(18,4), @Taxa decimal(18,4), @Despesa decimal(18,4)
+SELECT @Mercadorias = ISNULL(SUM([SUBTOTAL]), 0), @Desconto = ISNULL(SUM(ISNULL([DESCONTO_ITEM], 0) + ISNULL([DESCONTO_PEDIDO], 0) + ISNULL([DescontoSocioTorcedor], 0)), 0),
+       @Quantidade = ISNULL(SUM([Quantidade]), 0)
+FROM [pedido_item] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND ISNULL([STATUS], 0) = 0
+SELECT TOP 1 @Taxa = CONVERT(decimal(18,4), ISNULL(NULLIF([Taxa Entrega], ''), '0')) FROM [Configurações Entrega]
+SET @Despesa = CASE WHEN ISNULL(@FLG_RETIRADA, 0) = 1 THEN 0
+                    WHEN @TIPO_DESPESA = 1 THEN ROUND((@Mercadorias - @Desconto) * ISNULL(@Taxa, 0) / 100, 2)
+                    WHEN @TIPO_DESPESA = 2 THEN ISNULL(@Taxa, 0) * @Quantidade
+                    ELSE 0 END
+UPDATE [pedido] SET [TOTAL_MERCADORIAS] = @Mercadorias, [Subtotal] = @Mercadorias - @Desconto, [Desconto] = @Desconto,
+  [DESPESA_SERVICO] = @Despesa, [TOTAL] = @Mercadorias - @Desconto + @Despesa, [FLG_RETIRADA] = ISNULL(@FLG_RETIRADA, 0), [DT_ATUALIZACAO] = GETDATE()
+WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL
+SELECT [TOTAL_MERCADORIAS], [Subtotal] AS [SUBTOTAL], [Desconto] AS [DESCONTO], [DESPESA_SERVICO], [TOTAL]
+FROM [pedido] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL
 GO
 CREATE PROCEDURE [PEDIDO_TOTAIS_PAGAMENTO]
 @Código int = NULL,
@@ -12843,13 +12911,16 @@ AS
 SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [PEDIDO_TROCAR_STATUS]
-@Código int = NULL,
-@Código_Loja int = NULL,
-@Operador varchar(255) = NULL,
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@OPERADOR varchar(100) = NULL,
 @STATUS int = NULL,
-@GuidVenda varchar(255) = NULL
+@GuidVenda varchar(50) = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja) AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
+UPDATE [pedido] SET [STATUS_INICIAL] = [STATUS], [STATUS_FINAL] = @STATUS, [STATUS] = @STATUS, [OPERADOR] = @OPERADOR,
+  [GuidVenda] = ISNULL(@GuidVenda, [GuidVenda]), [DT_ALTERACAO] = GETDATE(), [DT_ATUALIZACAO] = GETDATE()
+WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL
+SELECT [Contador] FROM [pedido] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL
 GO
 CREATE PROCEDURE [PedidoEntregueGeraNumero]
 AS
@@ -12864,10 +12935,10 @@ AS
 UPDATE [pedido_item] SET [SEQ_ITEM_PEDIDO] = @SEQ_ITEM_PEDIDO, [DESCONTO_PEDIDO] = @DESCONTO_PEDIDO WHERE [Código] = @Código AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [PEDIDOITEM_IDENTIFICADOR_DELETE]
-@InputDado varchar(255) = NULL,
+@ID_PEDIDO varchar(50) = NULL,
 @Código_Loja int = NULL
 AS
-DELETE FROM [PEDIDOITEM_IDENTIFICADOR] WHERE [Código Loja] = @Código_Loja
+DELETE FROM [PEDIDOITEM_IDENTIFICADOR] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [Código Loja] = @Código_Loja
 GO
 CREATE PROCEDURE [Pedidos_Cancelados_Central_Entrega_Insert]
 @Mesa int = NULL,
@@ -13304,9 +13375,14 @@ GO
 CREATE PROCEDURE [PRODUTO_IDENTIFICADORES_SELECT]
 @ID_PEDIDO int = NULL,
 @Loja int = NULL,
-@SEQITEM int = NULL
+@SEQ_ITEM_PEDIDO int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@ID_PEDIDO IS NULL OR [ID_PEDIDO] = @ID_PEDIDO) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT CONVERT(int, pi.[ID_PEDIDO]) AS [ID_PEDIDO], pi.[Código Loja] AS [ID_LOJA], pi.[SEQ_ITEM_PEDIDO], pi.[Id_Identificacao] AS [ID_IDENTIFICACAO],
+       pi.[DT_RETORNO], n.[ID_IDENT], n.[COD_IDENT], n.[Código Produto], n.[DT_ATUALIZACAO]
+FROM [PEDIDOITEM_IDENTIFICADOR] pi
+LEFT JOIN [PRODUTO_NUMIDENT] n ON n.[ID_IDENT] = pi.[Id_Identificacao]
+WHERE pi.[ID_PEDIDO] = CONVERT(varchar(50), @ID_PEDIDO) AND pi.[Código Loja] = @Loja
+  AND (@SEQ_ITEM_PEDIDO IS NULL OR pi.[SEQ_ITEM_PEDIDO] = @SEQ_ITEM_PEDIDO)
 GO
 CREATE PROCEDURE [Produto_IPI_Seleciona]
 @Código int = NULL
@@ -13320,31 +13396,55 @@ DELETE FROM [PRODUTO_NUMIDENT] WHERE [ID_IDENT] = @ID_IDENT
 GO
 CREATE PROCEDURE [PRODUTO_NUMIDENT_INSERT]
 @Loja int = NULL,
-@CodProd decimal(18,4) = NULL,
-@CodIdentificador varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL
+@COD_PRODUTO float = NULL,
+@COD_IDENT int = NULL,
+@OPERADOR varchar(100) = NULL
 AS
-INSERT INTO [PRODUTO_NUMIDENT] ([Loja]) VALUES (@Loja)
+DECLARE @ID int
+SELECT @ID = ISNULL(MAX([ID_IDENT]), 0) + 1 FROM [PRODUTO_NUMIDENT]
+INSERT INTO [PRODUTO_NUMIDENT] ([ID_IDENT], [Loja], [Código Produto], [COD_IDENT], [COD_STATUS], [OPERADOR], [DT_ATUALIZACAO])
+VALUES (@ID, @Loja, @COD_PRODUTO, @COD_IDENT, 0, @OPERADOR, GETDATE())
 GO
 CREATE PROCEDURE [PRODUTO_NUMIDENT_MULTISELECT]
-@Loja int = NULL,
+@COD_LOJA int = NULL,
 @COD_PRODUTO float = NULL,
 @COD_IDENT int = NULL,
-@ID_PEDIDO varchar(255) = NULL,
-@DESC_PRODUTO varchar(255) = NULL,
-@GRUPO varchar(255) = NULL,
-@SUBGRUPO varchar(255) = NULL,
+@ID_PEDIDO int = NULL,
+@DESC_PRODUTO varchar(100) = NULL,
+@GRUPO varchar(100) = NULL,
+@SUBGRUPO varchar(100) = NULL,
 @COD_STATUS int = NULL
 AS
-SELECT * FROM [PRODUTO_NUMIDENT] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@COD_PRODUTO IS NULL OR [Código Produto] = @COD_PRODUTO) AND (@COD_IDENT IS NULL OR [COD_IDENT] = @COD_IDENT) AND (@COD_STATUS IS NULL OR [COD_STATUS] = @COD_STATUS)
+SELECT CONVERT(bit, 0) AS [MARCAR], n.[ID_IDENT], n.[COD_STATUS], n.[Código Produto], e.[Grupo], e.[Subgrupo], e.[Nome Produto], n.[COD_IDENT],
+       CASE n.[COD_STATUS] WHEN 0 THEN 'Disponível' WHEN 1 THEN 'Em trânsito' WHEN 2 THEN 'Em higienização' WHEN 3 THEN 'Em manutenção' WHEN 4 THEN 'Inativo' END AS [DES_STATUS],
+       n.[DT_ATUALIZACAO]
+FROM [PRODUTO_NUMIDENT] n
+LEFT JOIN [Estoque] e ON e.[Código Produto] = n.[Código Produto] AND e.[Loja] = n.[Loja]
+WHERE n.[Loja] = @COD_LOJA
+  AND (@COD_PRODUTO IS NULL OR n.[Código Produto] = @COD_PRODUTO)
+  AND (@COD_IDENT IS NULL OR n.[COD_IDENT] = @COD_IDENT)
+  AND (@ID_PEDIDO IS NULL OR EXISTS (SELECT 1 FROM [PEDIDOITEM_IDENTIFICADOR] pi WHERE pi.[Id_Identificacao] = n.[ID_IDENT] AND pi.[ID_PEDIDO] = CONVERT(varchar(50), @ID_PEDIDO)))
+  AND (@DESC_PRODUTO IS NULL OR e.[Nome Produto] LIKE '%' + @DESC_PRODUTO + '%')
+  AND (@GRUPO IS NULL OR e.[Grupo] LIKE '%' + @GRUPO + '%')
+  AND (@SUBGRUPO IS NULL OR e.[Subgrupo] LIKE '%' + @SUBGRUPO + '%')
+  AND (@COD_STATUS IS NULL OR n.[COD_STATUS] = @COD_STATUS)
+ORDER BY n.[Código Produto], n.[COD_IDENT]
 GO
 CREATE PROCEDURE [PRODUTO_NUMIDENT_SELECT]
-@Loja int = NULL,
+@COD_LOJA int = NULL,
 @COD_PRODUTO float = NULL,
 @COD_IDENT int = NULL,
-@IDENTICO varchar(255) = NULL
+@IDENTICO bit = NULL
 AS
-SELECT * FROM [PRODUTO_NUMIDENT] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@COD_PRODUTO IS NULL OR [Código Produto] = @COD_PRODUTO) AND (@COD_IDENT IS NULL OR [COD_IDENT] = @COD_IDENT)
+-- @IDENTICO = 1 asks for the identifier of that very code only, even when no product is given
+SELECT n.[ID_IDENT], n.[COD_STATUS], n.[COD_IDENT], n.[Código Produto], n.[DT_ATUALIZACAO],
+       CASE n.[COD_STATUS] WHEN 0 THEN 'Disponível' WHEN 1 THEN 'Em trânsito' WHEN 2 THEN 'Em higienização' WHEN 3 THEN 'Em manutenção' WHEN 4 THEN 'Inativo' END AS [DES_STATUS]
+FROM [PRODUTO_NUMIDENT] n
+WHERE n.[Loja] = @COD_LOJA
+  AND (@COD_PRODUTO IS NULL OR n.[Código Produto] = @COD_PRODUTO)
+  AND ((ISNULL(@IDENTICO, 0) = 0 AND (@COD_IDENT IS NULL OR n.[COD_IDENT] = @COD_IDENT))
+    OR (ISNULL(@IDENTICO, 0) = 1 AND n.[COD_IDENT] = @COD_IDENT))
+ORDER BY n.[COD_IDENT]
 GO
 CREATE PROCEDURE [Produto_PIS_COFINS_Copiar_Multiplos]
 @Operador varchar(255) = NULL
