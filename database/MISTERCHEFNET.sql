@@ -5181,16 +5181,54 @@ CREATE TABLE [Pedidos Compras Entregues] (
 [Nº] varchar(100) NULL,
 [Pedido] varchar(100) NULL,
 [CGC Fornecedor] varchar(100) NULL,
-[CGC Transportadora] int NULL,
+[CGC Transportadora] varchar(20) NULL,
 [Data Emissão] datetime NULL,
 [Estado] varchar(50) NULL,
-[Estado Transportadora] int NULL,
+[Estado Transportadora] varchar(2) NULL,
 [Frete por Conta] decimal(18,4) NULL,
 [Inscrição Estadual] varchar(20) NULL,
 [Modelo NF] varchar(100) NULL,
 [Placa Veiculo] varchar(100) NULL,
 [Serie NF] varchar(100) NULL,
-[Transportadora] int NULL
+[Transportadora] varchar(100) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[ICMS Aliquota Nota] decimal(18,4) NULL,
+[Desconto] decimal(18,4) NULL,
+[Acrescimo] decimal(18,4) NULL,
+[Frete] decimal(18,4) NULL,
+[Valor ICMS] decimal(18,4) NULL,
+[Nº Terminal] int NULL,
+[Código Login] int NULL,
+[Ref Pedido] int NULL,
+[Data Vencimento] datetime NULL,
+[CFOP] varchar(10) NULL,
+[CST] varchar(10) NULL,
+[CSOSN] bit NULL,
+[Aliquota ICMS] decimal(18,4) NULL,
+[Valor IPI] decimal(18,4) NULL,
+[IPI] decimal(18,4) NULL,
+[Base Calculo ICMS] decimal(18,4) NULL,
+[Base Calculo ICMS ST] decimal(18,4) NULL,
+[ICMS ST] decimal(18,4) NULL,
+[Custo Produto] decimal(18,4) NULL,
+[Seguro] decimal(18,4) NULL,
+[Entra Estoque] bit NULL,
+[Tributo Compra] varchar(100) NULL,
+[Situação] varchar(100) NULL,
+[Modelo XML] varchar(10) NULL,
+[Chave NFe] varchar(60) NULL,
+[CST PIS] varchar(10) NULL,
+[PIS Tipo Calculo] varchar(20) NULL,
+[PIS Aliquota Percentual] decimal(18,4) NULL,
+[PIS Aliquota Valor] decimal(18,4) NULL,
+[PIS Base Calculo] decimal(18,4) NULL,
+[PIS Valor] decimal(18,4) NULL,
+[CST COFINS] varchar(10) NULL,
+[COFINS Tipo Calculo] varchar(20) NULL,
+[COFINS Aliquota Percentual] decimal(18,4) NULL,
+[COFINS Aliquota Valor] decimal(18,4) NULL,
+[COFINS Base Calculo] decimal(18,4) NULL,
+[COFINS Valor] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Pedidos Recebidos Central Entrega] (
@@ -12627,37 +12665,42 @@ WHERE [Loja] = @Loja AND (ISNULL(@CodigoTicket, '') = '' OR [Código Ticket] = @
 ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Pedido_Compra_Busca_NF]
-@NUMERO_NF int = NULL,
-@SerieNF varchar(255) = NULL,
-@FornNF varchar(255) = NULL,
-@Pedido decimal(18,4) = NULL
+@NF varchar(100) = NULL,
+@SerieNF varchar(100) = NULL,
+@FornNF varchar(100) = NULL,
+@Pedido int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@NUMERO_NF IS NULL OR [NUMERO_NF] = @NUMERO_NF)
+SELECT TOP 1 [Loja], [Nº Pedido] FROM [Pedidos Compras Entregues]
+WHERE [NF] = @NF AND [Serie NF] = @SerieNF
+  AND ([Fornecedor] = @FornNF OR [CGC Fornecedor] = @FornNF OR CONVERT(varchar(100), [Código Fonrnecedor]) = @FornNF)
+  AND ISNULL([Nº Pedido], 0) <> ISNULL(@Pedido, 0) AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Pedido_Compra_Edita]
-@Pedido decimal(18,4) = NULL,
+@Pedido int = NULL,
 @Loja int = NULL,
 @Entrega datetime = NULL,
-@Fornecedor varchar(255) = NULL,
-@NUMERO_NF int = NULL,
+@Fornecedor varchar(100) = NULL,
+@NF varchar(100) = NULL,
 @Emissao datetime = NULL,
-@codFornecedor decimal(18,4) = NULL,
-@FornCNPJ varchar(255) = NULL,
-@FornIE varchar(255) = NULL,
-@FornUF varchar(255) = NULL,
-@p11 varchar(255) = NULL,
-@p12 varchar(255) = NULL,
-@p13 varchar(255) = NULL,
-@ModeloNF varchar(255) = NULL,
-@SerieNF varchar(255) = NULL,
+@codFornecedor int = NULL,
+@FornCNPJ varchar(100) = NULL,
+@FornIE varchar(20) = NULL,
+@FornUF varchar(50) = NULL,
+@ModeloNF varchar(100) = NULL,
+@SerieNF varchar(100) = NULL,
 @Frete decimal(18,4) = NULL,
-@Transportadora varchar(255) = NULL,
-@TranspCNPJ varchar(255) = NULL,
-@TranspUF varchar(255) = NULL,
-@Placa varchar(255) = NULL,
-@ModeloNF2 varchar(255) = NULL
+@Transportadora varchar(100) = NULL,
+@TranspCNPJ varchar(20) = NULL,
+@TranspUF varchar(2) = NULL,
+@Placa varchar(100) = NULL,
+@ModeloNFInformado varchar(100) = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@NUMERO_NF IS NULL OR [NUMERO_NF] = @NUMERO_NF) AND [Data Movimento ECF] BETWEEN @Entrega AND @Emissao
+-- unused: @ModeloNFInformado (the entry keeps the fiscal model code, @ModeloNF, that the caller derives from it)
+UPDATE [Pedidos Compras Entregues] SET [Data Entrega] = @Entrega, [Fornecedor] = @Fornecedor, [NF] = @NF, [Data Emissão] = @Emissao,
+  [Código Fonrnecedor] = @codFornecedor, [CGC Fornecedor] = @FornCNPJ, [Inscrição Estadual] = @FornIE, [Estado] = @FornUF,
+  [Modelo NF] = @ModeloNF, [Serie NF] = @SerieNF, [Frete por Conta] = @Frete, [Transportadora] = @Transportadora,
+  [CGC Transportadora] = @TranspCNPJ, [Estado Transportadora] = @TranspUF, [Placa Veiculo] = @Placa
+WHERE [Nº Pedido] = @Pedido AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [PEDIDO_EXCLUIR_ITEM]
 @ID_PEDIDO int = NULL,
@@ -12861,21 +12904,23 @@ GO
 CREATE PROCEDURE [Pedido_Seleciona_Pontos_Impressao]
 @Mesa int = NULL,
 @Terminal int = NULL,
-@Cozinha varchar(255) = NULL,
-@Copa varchar(255) = NULL,
-@Copa2 varchar(255) = NULL,
-@Copa3 varchar(255) = NULL,
-@Bar varchar(255) = NULL,
+@Cozinha varchar(100) = NULL,
+@Copa varchar(100) = NULL,
+@Copa2 varchar(100) = NULL,
+@Copa3 varchar(100) = NULL,
+@Bar varchar(100) = NULL,
 @Encerrado bit = NULL,
-@Copa4 varchar(255) = NULL,
-@Copa5 varchar(255) = NULL,
-@Copa6 varchar(255) = NULL,
-@Copa7 varchar(255) = NULL,
-@Copa8 varchar(255) = NULL,
-@Copa9 varchar(255) = NULL,
-@Copa10 varchar(255) = NULL
+@Copa4 varchar(100) = NULL,
+@Copa5 varchar(100) = NULL,
+@Copa6 varchar(100) = NULL,
+@Copa7 varchar(100) = NULL,
+@Copa8 varchar(100) = NULL,
+@Copa9 varchar(100) = NULL,
+@Copa10 varchar(100) = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa)
+SELECT DISTINCT [Local Impressão] FROM [Movimentação]
+WHERE [MESA] = @Mesa AND [Terminal] = @Terminal AND ISNULL([Encerrado], 0) = ISNULL(@Encerrado, 0) AND ISNULL([Impresso], 0) = 0
+  AND [Local Impressão] IN (@Cozinha, @Copa, @Copa2, @Copa3, @Bar, @Copa4, @Copa5, @Copa6, @Copa7, @Copa8, @Copa9, @Copa10)
 GO
 CREATE PROCEDURE [PEDIDO_SUBTOTAIS]
 @Código int = NULL,
@@ -12942,78 +12987,100 @@ DELETE FROM [PEDIDOITEM_IDENTIFICADOR] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [Códi
 GO
 CREATE PROCEDURE [Pedidos_Cancelados_Central_Entrega_Insert]
 @Mesa int = NULL,
-@Contador decimal(18,4) = NULL,
+@Contador int = NULL,
 @Motivo varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL,
 @DtHoraExclusao datetime = NULL,
 @Encerrado bit = NULL,
-@Cupom decimal(18,4) = NULL
+@Cupom int = NULL
 AS
-INSERT INTO [Pedidos Cancelados] ([Mesa], [Loja]) VALUES (@Mesa, @Loja)
+-- without the order's coupon, the central's coupon of the table's items is taken
+INSERT INTO [Pedidos Cancelados Central Entrega] ([Cupom], [Loja Destino], [Contador Inteiro], [Motivo], [Operador], [Data/Hora Exclusao])
+VALUES (ISNULL(NULLIF(@Cupom, 0), (SELECT TOP 1 [Nº Cupom Entrega central] FROM [Movimentação] WHERE [MESA] = @Mesa AND ISNULL([Encerrado], 0) = ISNULL(@Encerrado, 0) AND [Contador Inteiros] = @Contador)),
+        @Loja, @Contador, @Motivo, @Operador, @DtHoraExclusao)
 GO
 CREATE PROCEDURE [Pedidos_Compras_Encomendado]
-@CONTADOR varchar(255) = NULL,
-@CONTADOR2 varchar(255) = NULL,
+@CodigoProduto float = NULL,
+@Loja int = NULL,
 @Quantidade decimal(18,4) = NULL
 AS
-SELECT * FROM [Pedidos Compras]
+UPDATE [Estoque] SET [Quantidade Pedido] = ISNULL([Quantidade Pedido], 0) + @Quantidade WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Pedidos_Compras_Entregues_Insert_01_30]
-@Pedido varchar(255) = NULL,
+@Pedido int = NULL,
 @DataEntrada datetime = NULL,
-@Data_Pedido datetime = NULL,
-@GridView2 varchar(255) = NULL,
-@ItemQuantidade decimal(18,4) = NULL,
-@Fornecedor varchar(255) = NULL,
-@GridView22 varchar(255) = NULL,
-@GridView23 varchar(255) = NULL,
+@DataPedido datetime = NULL,
+@CodigoProduto float = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Fornecedor varchar(100) = NULL,
+@Preco decimal(18,4) = NULL,
+@Valor decimal(18,4) = NULL,
 @Bonificado bit = NULL,
-@p10 varchar(255) = NULL,
-@itemDesconto decimal(18,4) = NULL,
-@itemAcrescimo decimal(18,4) = NULL,
-@itemFrete decimal(18,4) = NULL,
-@ValorItemICMS decimal(18,4) = NULL,
-@NumeroNotaFiscal decimal(18,4) = NULL,
-@TerminalNumero decimal(18,4) = NULL,
+@AliquotaICMSNota decimal(18,4) = NULL,
+@Desconto decimal(18,4) = NULL,
+@Acrescimo decimal(18,4) = NULL,
+@Frete decimal(18,4) = NULL,
+@ValorICMS decimal(18,4) = NULL,
+@NotaFiscal varchar(100) = NULL,
+@Terminal int = NULL,
 @Loja int = NULL,
-@p18 decimal(18,4) = NULL,
-@p19 bit = NULL,
-@p20 decimal(18,4) = NULL,
-@GridView24 varchar(255) = NULL,
-@GridView25 varchar(255) = NULL,
-@vVencimento datetime = NULL,
-@Data_Emissão datetime = NULL,
-@ToShortDateString datetime = NULL,
-@ItemCFOP varchar(255) = NULL,
-@ItemCST varchar(255) = NULL,
-@ItemAliquotaICMS decimal(18,4) = NULL,
-@ItemAliquotaIPI decimal(18,4) = NULL,
-@ItemIPI decimal(18,4) = NULL,
-@CodigoFornecedor decimal(18,4) = NULL,
-@CNPJFornecedor varchar(255) = NULL,
-@InscricaoFornecedor varchar(255) = NULL,
-@EstadoFornecedor varchar(255) = NULL,
-@ModeloNota varchar(255) = NULL,
-@SerieNota varchar(255) = NULL,
+@CodigoLogin int = NULL,
+@Cancelado bit = NULL,
+@RefPedido int = NULL,
+@Grupo varchar(100) = NULL,
+@Subgrupo varchar(100) = NULL,
+@DataVencimento datetime = NULL,
+@DataEmissao datetime = NULL,
+@DataAlteracao datetime = NULL,
+@CFOP varchar(10) = NULL,
+@CST varchar(10) = NULL,
+@CSOSN bit = NULL,
+@AliquotaICMS decimal(18,4) = NULL,
+@ValorIPI decimal(18,4) = NULL,
+@IPI decimal(18,4) = NULL,
+@CodigoFornecedor int = NULL,
+@CNPJFornecedor varchar(100) = NULL,
+@InscricaoFornecedor varchar(20) = NULL,
+@EstadoFornecedor varchar(50) = NULL,
+@ModeloNota varchar(100) = NULL,
+@SerieNota varchar(100) = NULL,
 @BaseCalculoICMS decimal(18,4) = NULL,
 @BaseCalculoICMSST decimal(18,4) = NULL,
-@ItemICMSST decimal(18,4) = NULL,
-@CustoRateiaProduto varchar(255) = NULL,
-@CustoRateiaProduto2 varchar(255) = NULL,
-@itemSeguro decimal(18,4) = NULL,
-@Frete_por_Conta decimal(18,4) = NULL,
-@Transportadora int = NULL,
-@CNPJTransportadora varchar(255) = NULL,
-@Estado_Transportadora int = NULL,
-@Placa_Veiculo varchar(255) = NULL,
-@xAvulso bit = NULL,
-@xTributoCompra varchar(255) = NULL,
-@RelatorioDRE varchar(255) = NULL,
-@RelatorioDRE2 varchar(255) = NULL,
-@CalculaPercentualProduto varchar(255) = NULL
+@ICMSST decimal(18,4) = NULL,
+@CustoProduto decimal(18,4) = NULL,
+@ValorTotalNF decimal(18,4) = NULL,
+@Seguro decimal(18,4) = NULL,
+@FretePorConta decimal(18,4) = NULL,
+@Transportadora varchar(100) = NULL,
+@CNPJTransportadora varchar(20) = NULL,
+@EstadoTransportadora varchar(2) = NULL,
+@PlacaVeiculo varchar(100) = NULL,
+@EntraEstoque bit = NULL,
+@TributoCompra varchar(100) = NULL,
+@PlanoContas varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@Percentual decimal(18,4) = NULL,
+@DividirPor varchar(100) = NULL,
+@Situacao varchar(100) = NULL,
+@ModeloXML varchar(10) = NULL,
+@ChaveNFe varchar(60) = NULL,
+@CstPis varchar(10) = NULL,
+@TipoCalculoPis varchar(20) = NULL,
+@AliquotaPercentualPis decimal(18,4) = NULL,
+@AliquotaValorPis decimal(18,4) = NULL,
+@BaseCalculoPis decimal(18,4) = NULL,
+@ValorPis decimal(18,4) = NULL,
+@CstCofins varchar(10) = NULL,
+@TipoCalculoCofins varchar(20) = NULL,
+@AliquotaPercentualCofins decimal(18,4) = NULL,
+@AliquotaValorCofins decimal(18,4) = NULL,
+@BaseCalculoCofins decimal(18,4) = NULL,
+@ValorCofins decimal(18,4) = NULL
 AS
-INSERT INTO [Pedidos Compras Entregues] ([Pedido], [Data Pedido], [Fornecedor], [Bonificado], [Loja], [Data Emissão], [Frete por Conta], [Transportadora], [Estado Transportadora], [Placa Veiculo]) VALUES (@Pedido, @Data_Pedido, @Fornecedor, @Bonificado, @Loja, @Data_Emissão, @Frete_por_Conta, @Transportadora, @Estado_Transportadora, @Placa_Veiculo)
+INSERT INTO [Pedidos Compras Entregues] ([Nº Pedido], [Data Entrega], [Data Pedido], [CÓDIGO PRODUTO], [Quantidade Entregue], [Fornecedor], [Preço Compra], [Valor], [Bonificado], [ICMS Aliquota Nota], [Desconto], [Acrescimo], [Frete], [Valor ICMS], [NF], [Nº Terminal], [Loja], [Código Login], [Deletado], [Ref Pedido], [Grupo], [Subgrupo], [Data Vencimento], [Data Emissão], [Data], [CFOP], [CST], [CSOSN], [Aliquota ICMS], [Valor IPI], [IPI], [Código Fonrnecedor], [CGC Fornecedor], [Inscrição Estadual], [Estado], [Modelo NF], [Serie NF], [Base Calculo ICMS], [Base Calculo ICMS ST], [ICMS ST], [Custo Produto], [Valor Total NF], [Seguro], [Frete por Conta], [Transportadora], [CGC Transportadora], [Estado Transportadora], [Placa Veiculo], [Entra Estoque], [Tributo Compra], [Plano de Contas], [Plano de Contas2], [%], [Dividido por], [Situação], [Modelo XML], [Chave NFe], [CST PIS], [PIS Tipo Calculo], [PIS Aliquota Percentual], [PIS Aliquota Valor], [PIS Base Calculo], [PIS Valor], [CST COFINS], [COFINS Tipo Calculo], [COFINS Aliquota Percentual], [COFINS Aliquota Valor], [COFINS Base Calculo], [COFINS Valor], [Produto])
+SELECT @Pedido, @DataEntrada, @DataPedido, @CodigoProduto, @Quantidade, @Fornecedor, @Preco, @Valor, @Bonificado, @AliquotaICMSNota, @Desconto, @Acrescimo, @Frete, @ValorICMS, @NotaFiscal, @Terminal, @Loja, @CodigoLogin, @Cancelado, @RefPedido, @Grupo, @Subgrupo, @DataVencimento, @DataEmissao, @DataAlteracao, @CFOP, @CST, @CSOSN, @AliquotaICMS, @ValorIPI, @IPI, @CodigoFornecedor, @CNPJFornecedor, @InscricaoFornecedor, @EstadoFornecedor, @ModeloNota, @SerieNota, @BaseCalculoICMS, @BaseCalculoICMSST, @ICMSST, @CustoProduto, @ValorTotalNF, @Seguro, @FretePorConta, @Transportadora, @CNPJTransportadora, @EstadoTransportadora, @PlacaVeiculo, @EntraEstoque, @TributoCompra, @PlanoContas, @PlanoContas2, @Percentual, @DividirPor, @Situacao, @ModeloXML, @ChaveNFe, @CstPis, @TipoCalculoPis, @AliquotaPercentualPis, @AliquotaValorPis, @BaseCalculoPis, @ValorPis, @CstCofins, @TipoCalculoCofins, @AliquotaPercentualCofins, @AliquotaValorCofins, @BaseCalculoCofins, @ValorCofins,
+  (SELECT [Nome Produto] FROM [Estoque] WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Pedidos_Entregador_Seleciona]
 @Codigo float = NULL,
@@ -14859,6 +14926,7 @@ CREATE PROCEDURE [PedidosOnline_Consulta_Item_Codigo_Externo]
 @CodigoIntegracao int = NULL,
 @CodigoExterno varchar(100) = NULL
 AS
+-- unused: @CodigoIntegracao (a product has one external code, [Estoque].[CodigoExterno], whichever integration sends it)
 SELECT TOP 1 [Código Produto] FROM [Estoque] WHERE [CodigoExterno] = @CodigoExterno
 GO
 CREATE PROCEDURE [PedidosOnline_Consulta_Movimentacao_Mesa]
