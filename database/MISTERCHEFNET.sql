@@ -5233,7 +5233,8 @@ CREATE TABLE [Pedidos Compras Entregues] (
 GO
 CREATE TABLE [Pedidos Recebidos Central Entrega] (
 [Nº Cupom] int NULL,
-[Nº Cupom Central] int NULL
+[Nº Cupom Central] int NULL,
+[GuidVenda] varchar(50) NULL
 )
 GO
 CREATE TABLE [PedidosOnline] (
@@ -13090,24 +13091,34 @@ SELECT * FROM [pedido] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja 
 GO
 CREATE PROCEDURE [Pedidos_Recebidos_Central_Entrega_Insert]
 @Nº_Cupom int = NULL,
-@Retorno1 decimal(18,4) = NULL,
-@guidVendaGravar varchar(255) = NULL
+@Nº_Cupom_Central int = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [Pedidos Recebidos Central Entrega] ([Nº Cupom]) VALUES (@Nº_Cupom)
+INSERT INTO [Pedidos Recebidos Central Entrega] ([Nº Cupom], [Nº Cupom Central], [GuidVenda]) VALUES (@Nº_Cupom, @Nº_Cupom_Central, @GuidVenda)
 GO
 CREATE PROCEDURE [Pesquisa_Clientes_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(50) = NULL,
+@BuscaRapida int = NULL,
+@Loja int = NULL
 AS
 SELECT * FROM [Clientes]
+WHERE @Pesquisa = 'Código' AND [Código Cliente] = @BuscaRapida AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Pesquisa_Clientes_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(50) = NULL,
 @BuscaRapida varchar(255) = NULL,
-@Loja int = NULL,
-@Loja2 decimal(18,4) = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Clientes]
+WHERE (@Loja IS NULL OR [Loja] = @Loja)
+  AND ((@Pesquisa = 'Código Externo' AND CONVERT(varchar(50), [CodigoExterno]) LIKE @BuscaRapida)
+    OR (@Pesquisa = 'Endereço' AND [Endereço] LIKE @BuscaRapida)
+    OR (@Pesquisa = 'Nome' AND [Nome Cliente] LIKE @BuscaRapida)
+    OR (@Pesquisa = 'Telefone' AND ([Telefone] LIKE @BuscaRapida OR [Telefone_Celular] LIKE @BuscaRapida OR [Telefone_comercial] LIKE @BuscaRapida))
+    OR (@Pesquisa = 'Cracha' AND CONVERT(varchar(50), [Numero Cracha]) LIKE @BuscaRapida)
+    OR (@Pesquisa = 'CPF' AND REPLACE(REPLACE([CPF], '.', ''), '-', '') LIKE @BuscaRapida)
+    OR (@Pesquisa = 'CNPJ' AND (REPLACE(REPLACE(REPLACE([CGC], '.', ''), '-', ''), '/', '') LIKE @BuscaRapida OR REPLACE(REPLACE(REPLACE([CNPJ], '.', ''), '-', ''), '/', '') LIKE @BuscaRapida)))
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Plano_Contas_Carrega_Grade]
 AS
@@ -13197,84 +13208,191 @@ INSERT INTO [Pontos Franquia] ([Data Lançamento], [Operador], [Código Loja], [
 VALUES (@DataLancamento, @Operador, @Código_Loja, @DataPontuacao, @CodigoMotivo, @NomeMotivo, @QtdePontos)
 GO
 CREATE PROCEDURE [Portaria_Update_Produto]
-@Mesa decimal(18,4) = NULL,
+@Mesa int = NULL,
 @Gerado bit = NULL,
 @Data_Hora_Venda datetime = NULL,
-@Cliente varchar(255) = NULL,
-@Loja_Cliente decimal(18,4) = NULL
+@Cliente int = NULL,
+@Loja_Cliente int = NULL
 AS
-UPDATE [Produto] SET [Data/Hora Venda] = @Data_Hora_Venda, [Cliente] = @Cliente WHERE [Loja Cliente] = @Loja_Cliente
+UPDATE [Movimentação] SET [Gerado] = @Gerado, [Data/Hora] = @Data_Hora_Venda, [Código Cliente] = @Cliente, [Loja Cliente] = @Loja_Cliente
+WHERE [MESA] = @Mesa
 GO
 CREATE PROCEDURE [Proc_Rel_12_ProdutoCMV]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@CustoAtual bit = NULL,
-@Loja int = NULL,
-@Grupo varchar(255) = NULL,
-@SubGrupo varchar(255) = NULL,
-@ChkCortesias bit = NULL,
-@SelecaoLojas varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@CustoAtual bit = 0,
+@PorLoja bit = 0,
+@PorGrupo bit = 0,
+@PorSubgrupo bit = 0,
+@SemCortesias bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data/Hora Venda] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- the cost of goods sold per product of the period (by store, group, subgroup when asked), at the cost of the sale
+-- or the current cost (@CustoAtual); @SelecaoLojas: the screen's store condition on P (e.g. (P.Loja IN (1,3)))
+DECLARE @Custo nvarchar(200), @Campos nvarchar(1000), @Grupos nvarchar(200), @Onde nvarchar(2000), @Comando nvarchar(4000)
+SET @Custo = CASE WHEN @CustoAtual = 1 THEN N'E.[Preço Compra] / E.[Dividido por]' ELSE N'P.[Preço Compra] / P.[Dividido por]' END
+SET @Grupos = N'P.[Código Produto], P.[Nome Produto]' + CASE WHEN @PorLoja = 1 THEN N', P.[Loja]' ELSE N'' END
+  + CASE WHEN @PorGrupo = 1 THEN N', P.[Grupo]' ELSE N'' END + CASE WHEN @PorSubgrupo = 1 THEN N', P.[Subgrupo]' ELSE N'' END
+SET @Onde = N'ISNULL(P.[Composição], 0) = 0' + CASE WHEN @SemCortesias = 1 THEN N' AND ISNULL(P.[Cortesia], 0) = 0' ELSE N'' END
+  + N' AND P.[Data Caixa] >= @Inicio AND P.[Data Caixa] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+  + CASE WHEN @CustoAtual = 1 THEN N' AND E.[Preço Compra] > 0' ELSE N' AND P.[Preço Compra] > 0' END + N' AND P.[Preço] > 0'
+SET @Comando = N'SELECT ' + @Grupos + N',
+SUM(P.[Quantidade]) AS [Qtde Venda],
+SUM((' + @Custo + N') * P.[Quantidade]) / SUM(P.[Quantidade]) AS [CMV],
+100 * (SUM((' + @Custo + N') * P.[Quantidade]) / SUM(P.[Preço] * P.[Quantidade])) AS [% CMV],
+SUM((' + @Custo + N') * P.[Quantidade]) AS [Total Custo],
+SUM(P.[Preço] * P.[Quantidade]) / SUM(P.[Quantidade]) AS [Preço Venda],
+SUM(P.[Preço] * P.[Quantidade]) AS [Total Vendas],
+(SUM(P.[Preço] * P.[Quantidade]) - SUM((' + @Custo + N') * P.[Quantidade])) / SUM(P.[Quantidade]) AS [Margem Contribuição],
+SUM(P.[Preço] * P.[Quantidade]) - SUM((' + @Custo + N') * P.[Quantidade]) AS [Total Margem],
+100 * (SUM(P.[Quantidade]) / (SELECT SUM(P1.[Quantidade]) FROM [Produto] P1 INNER JOIN [Estoque] E1 ON P1.[Código Produto] = E1.[Código Produto] AND P1.[Loja] = E1.[Loja] WHERE '
+  + REPLACE(REPLACE(@Onde, 'P.', 'P1.'), 'E.', 'E1.') + N')) AS [% Vendas Qtde]
+FROM [Produto] P INNER JOIN [Estoque] E ON P.[Código Produto] = E.[Código Produto] AND P.[Loja] = E.[Loja]
+WHERE ' + @Onde + N'
+GROUP BY ' + @Grupos
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_21_ContasAPagar]
-@Data1 datetime = NULL,
-@Data2 datetime = NULL,
-@Pagas bit = NULL,
-@Excluidas bit = NULL,
-@DataInicio varchar(255) = NULL,
-@Loja int = NULL,
-@Abertas bit = NULL
+@Inicio varchar(30) = NULL,
+@Fim varchar(30) = NULL,
+@Pagas bit = 0,
+@Excluidas bit = 0,
+@CampoData varchar(100) = NULL,
+@SelecaoLojas varchar(4000) = NULL,
+@Abertas bit = 0
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Atualização] BETWEEN @Data1 AND @Data2
+-- the bills to pay of the period by the date column the screen chose (@CampoData), or by control number when it gives none;
+-- only paid ones (@Pagas), only open ones (@Abertas), the deleted ones instead of the others (@Excluidas);
+-- @SelecaoLojas: the screen's store condition (e.g. (Loja = 1 OR Loja = 2))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT * FROM [Contas a Pagar] WHERE '
+  + CASE WHEN @Pagas = 1 THEN N'[Pagamento] = 1 AND ' ELSE N'' END
+  + CASE WHEN @Abertas = 1 THEN N'ISNULL([Pagamento], 0) = 0 AND ' ELSE N'' END
+  + CASE WHEN @Excluidas = 1 THEN N'[Deletado] = 1 AND ' ELSE N'ISNULL([Deletado], 0) = 0 AND ' END
+  + CASE WHEN ISNULL(@CampoData, '') <> '' THEN N'[' + REPLACE(@CampoData, ']', '') + N'] >= CONVERT(datetime, @I) AND [' + REPLACE(@CampoData, ']', '') + N'] <= CONVERT(datetime, @F)'
+         ELSE N'[N Controle] >= CONVERT(int, @I) AND [N Controle] <= CONVERT(int, @F)' END
+  + N' AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+EXEC sp_executesql @Comando, N'@I varchar(30), @F varchar(30)', @Inicio, @Fim
 GO
 CREATE PROCEDURE [Proc_Rel_22_ContasAPagarMensal]
-@Excluidas bit = NULL,
-@Pagas bit = NULL,
-@Abertas bit = NULL,
-@x01Campo varchar(255) = NULL,
-@DataEscolhida varchar(255) = NULL
+@Excluidas bit = 0,
+@Pagas bit = 0,
+@Abertas bit = 0,
+@Campo varchar(100) = NULL,
+@DataEscolhida varchar(100) = NULL,
+@Ano int = NULL,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Contas a Pagar]
+-- the bills to pay of the year month by month per chart-of-accounts entry (@Campo, [Plano de Contas] or [Plano de Contas2]),
+-- by the date column the screen chose; purchase bills are split over the delivered orders' accounts by their share ([%]);
+-- @SelecaoLojas: the screen's store condition on C (e.g. (C.Loja = 1))
+DECLARE @Col nvarchar(110), @Data nvarchar(110), @Onde nvarchar(1000), @Meses nvarchar(2000), @Comando nvarchar(4000)
+SET @Col = N'[' + REPLACE(REPLACE(@Campo, '[', ''), ']', '') + N']'
+SET @Data = N'C.[' + REPLACE(REPLACE(@DataEscolhida, '[', ''), ']', '') + N']'
+SET @Onde = CASE WHEN @Pagas = 1 THEN N'C.[Pagamento] = 1' WHEN @Abertas = 1 THEN N'ISNULL(C.[Pagamento], 0) = 0' ELSE N'1 = 1' END
+  + N' AND C.[Valor] > 0 AND YEAR(' + @Data + N') = @A AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+  + CASE WHEN @Excluidas = 1 THEN N' AND C.[Deletado] = 1' ELSE N' AND ISNULL(C.[Deletado], 0) = 0' END
+SET @Meses = N'SUM(CASE WHEN M = 1 THEN V ELSE 0 END) AS [Jan], SUM(CASE WHEN M = 2 THEN V ELSE 0 END) AS [Fev], SUM(CASE WHEN M = 3 THEN V ELSE 0 END) AS [Mar],
+SUM(CASE WHEN M = 4 THEN V ELSE 0 END) AS [Abr], SUM(CASE WHEN M = 5 THEN V ELSE 0 END) AS [Mai], SUM(CASE WHEN M = 6 THEN V ELSE 0 END) AS [Jun],
+SUM(CASE WHEN M = 7 THEN V ELSE 0 END) AS [Jul], SUM(CASE WHEN M = 8 THEN V ELSE 0 END) AS [Ago], SUM(CASE WHEN M = 9 THEN V ELSE 0 END) AS [Set],
+SUM(CASE WHEN M = 10 THEN V ELSE 0 END) AS [Out], SUM(CASE WHEN M = 11 THEN V ELSE 0 END) AS [Nov], SUM(CASE WHEN M = 12 THEN V ELSE 0 END) AS [Dez], SUM(V) AS [Total]'
+SET @Comando = N'SELECT TMP.' + @Col + N', ' + @Meses + N'
+FROM (SELECT C.' + @Col + N', MONTH(' + @Data + N') AS M, C.[Valor] AS V FROM [Contas a Pagar] C WHERE ' + @Onde + N' AND ISNULL(C.[Compra], 0) = 0
+UNION ALL
+SELECT P.' + @Col + N', MONTH(' + @Data + N') AS M, C.[Valor] / 100 * P.[%] AS V FROM [Contas a Pagar] C INNER JOIN [Pedidos Compras Entregues] P ON C.[Nº Pedido] = P.[Nº Pedido] WHERE ' + @Onde + N' AND C.[Compra] = 1) TMP
+GROUP BY TMP.' + @Col
+EXEC sp_executesql @Comando, N'@A int', @Ano
 GO
 CREATE PROCEDURE [Proc_Rel_23_EstoqueProdutos]
-@ChkFornecedor bit = NULL,
-@Inventario bit = NULL,
-@ChkInsumos bit = NULL,
-@ChkProcessados bit = NULL,
-@EstoqueMaiorZero bit = NULL,
-@SelecaoLojas varchar(255) = NULL
+@PorFornecedor bit = 0,
+@Inventario bit = 0,
+@Insumos bit = 0,
+@Processados bit = 0,
+@EstoqueMaiorZero bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Estoque]
+-- the stock of the chosen store's products, ordered by supplier (@PorFornecedor) or by group and subgroup; only the products
+-- counted at closing (@Inventario), only raw materials (@Insumos: neither composed nor processed), only processed ones
+-- (@Processados), only those in stock (@EstoqueMaiorZero); @SelecaoLojas: the screen's store condition (e.g. (Loja =1))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT [Grupo], [Subgrupo], [Código Produto], [Nome Produto], [Quantidade Estoque], [Preço Venda], [Preço Compra], [Fornecedor],
+[Unidade], [Quantidade Mínima], [Unidade Compra], [Dividido por],
+[Quantidade Estoque] / NULLIF([Dividido por], 0) AS [Quantidade Compra],
+[Quantidade Estoque] * [Preço Compra] / ISNULL(NULLIF([Dividido por], 0), 1) AS [Valor]
+FROM [Estoque]
+WHERE ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+  + CASE WHEN @Inventario = 1 THEN N' AND [Inventario no Fechamento] = 1' ELSE N'' END
+  + CASE WHEN @Insumos = 1 THEN N' AND ISNULL([Produto Composto], 0) = 0 AND ISNULL([Processado], 0) = 0' ELSE N'' END
+  + CASE WHEN @Processados = 1 THEN N' AND [Processado] = 1' ELSE N'' END
+  + CASE WHEN @EstoqueMaiorZero = 1 THEN N' AND [Quantidade Estoque] > 0' ELSE N'' END
+  + CASE WHEN @PorFornecedor = 1 THEN N' ORDER BY [Fornecedor], [Nome Produto]' ELSE N' ORDER BY [Grupo], [Subgrupo], [Nome Produto]' END
+EXEC sp_executesql @Comando
 GO
 CREATE PROCEDURE [Proc_Rel_24_ListaProduto]
-@ChkExibirnoCardapio bit = NULL,
-@SelecaoLojaC decimal(18,4) = NULL
+@SoExibidosNoCardapio bit = 0,
+@Loja int = NULL
 AS
-SELECT * FROM [Produto]
+-- the chosen store's product register, only the products shown on the menu when asked
+SELECT * FROM [Estoque]
+WHERE [Loja] = @Loja AND (ISNULL(@SoExibidosNoCardapio, 0) = 0 OR ISNULL([Não Exibir no Cardápio], 0) = 0)
+ORDER BY [Grupo], [Subgrupo], [Nome Produto]
 GO
 CREATE PROCEDURE [Proc_Rel_25_ProdutoCompostoProcessado]
-@ChkProcessados bit = NULL,
-@x01SelecaoLojas varchar(255) = NULL
+@SoProcessados bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Produto]
+-- the composed products of the chosen stores, only the processed ones when asked;
+-- @SelecaoLojas: the screen's store condition (e.g. (Loja =1 or Loja =3))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT [Código Produto], [Nome Produto], [Grupo], [Subgrupo], [Unidade], [Preço Compra], [Processado], [Preço Venda] FROM [Estoque] WHERE '
+  + CASE WHEN @SoProcessados = 1 THEN N'[Processado] = 1 AND ' ELSE N'' END
+  + N'[Produto Composto] = 1 AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+EXEC sp_executesql @Comando
 GO
 CREATE PROCEDURE [Proc_Rel_26_Observacao]
 AS
 SELECT * FROM [Observações]
 GO
 CREATE PROCEDURE [Proc_Rel_31_Descontos]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@ChkCupom bit = NULL,
-@Código_Validador int = NULL,
-@ChkCaixa bit = NULL,
-@ChkPeriodo bit = NULL,
-@Operador varchar(255) = NULL,
-@ChkCortesias bit = NULL,
-@x01Replace varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@PorCupom bit = 0,
+@PorValidador bit = 0,
+@PorCaixa bit = 0,
+@PorPeriodo bit = 0,
+@PorOperador bit = 0,
+@SemCortesias bit = 0,
+@ColunasSetores varchar(4000) = NULL,
+@ColunaTotal varchar(100) = NULL,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Descontos] WHERE (@Código_Validador IS NULL OR [Código Validador] = @Código_Validador) AND [Data Caixa] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- the discounts of the period per day and reason (and per coupon, validator, till, period, operator when asked), with the
+-- screen's per-sector columns (@ColunasSetores: its subqueries, each ending in a comma) and the total under @ColunaTotal;
+-- @SelecaoLojas: the screen's store condition on C (e.g. (C.Loja = 1))
+DECLARE @Iguais nvarchar(400), @Lojas nvarchar(4000), @Comando nvarchar(4000)
+SET @Lojas = ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+SET @Iguais = CASE WHEN @PorCupom = 1 THEN N' AND [Nº Cupom] = C.[Nº Cupom]' ELSE N'' END
+  + CASE WHEN @PorValidador = 1 THEN N' AND [Código Validador] = C.[Código Validador]' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N' AND [Nº Caixa] = C.[Nº Caixa]' ELSE N'' END
+  + CASE WHEN @PorPeriodo = 1 THEN N' AND [Período] = C.[Período]' ELSE N'' END
+  + CASE WHEN @PorOperador = 1 THEN N' AND [Operador] = C.[Operador]' ELSE N'' END
+SET @Comando = N'SELECT C.[Data Caixa], '
+  + CASE WHEN @PorCupom = 1 THEN N'C.[Nº Cupom], ' ELSE N'' END + N'C.[Motivo], '
+  + CASE WHEN @PorValidador = 1 THEN N'C.[Código Validador], ' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N'C.[Nº Caixa] AS [Caixa], ' ELSE N'' END
+  + CASE WHEN @PorPeriodo = 1 THEN N'C.[Período] AS [Período], ' ELSE N'' END
+  + CASE WHEN @PorOperador = 1 THEN N'C.[Operador] AS [Operador], ' ELSE N'' END
+  + ISNULL(@ColunasSetores, N'')
+  + N'(SELECT SUM([Valor Desconto]) FROM [Descontos] WHERE [Motivo] = C.[Motivo] AND [Data Caixa] = C.[Data Caixa]' + @Iguais
+  + N' AND ' + REPLACE(@Lojas, 'C.', '') + N') AS [' + REPLACE(ISNULL(NULLIF(@ColunaTotal, ''), 'Total'), ']', '') + N']
+FROM [Descontos] C WHERE ' + CASE WHEN @SemCortesias = 1 THEN N'ISNULL(C.[Cortesia], 0) = 0 AND ' ELSE N'' END
+  + N'C.[Data Caixa] >= @I AND C.[Data Caixa] <= @F AND ' + @Lojas + N'
+GROUP BY C.[Data Caixa], ' + CASE WHEN @PorCupom = 1 THEN N'C.[Nº Cupom], ' ELSE N'' END + N'C.[Motivo]'
+  + CASE WHEN @PorValidador = 1 THEN N', C.[Código Validador]' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N', C.[Nº Caixa]' ELSE N'' END
+  + CASE WHEN @PorPeriodo = 1 THEN N', C.[Período]' ELSE N'' END
+  + CASE WHEN @PorOperador = 1 THEN N', C.[Operador]' ELSE N'' END
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_32_Sangrias]
 @DataInicio datetime = NULL,
