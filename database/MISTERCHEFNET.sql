@@ -2134,7 +2134,10 @@ CREATE TABLE [Contas Canceladas] (
 [Mesa] int NULL,
 [Operador] varchar(100) NULL,
 [Motivo] varchar(255) NULL,
-[Valor] decimal(18,4) NULL
+[Valor] decimal(18,4) NULL,
+[Período] varchar(100) NULL,
+[Nº Caixa] int NULL,
+[Automatico] bit NULL
 )
 GO
 CREATE TABLE [Contas Canceladas Local] (
@@ -13397,26 +13400,55 @@ GO
 CREATE PROCEDURE [Proc_Rel_32_Sangrias]
 @DataInicio datetime = NULL,
 @DataFim datetime = NULL,
-@ChkCaixa bit = NULL,
-@ChkPeriodo bit = NULL,
-@ChkOperador bit = NULL,
-@SelecaoLojas varchar(255) = NULL
+@PorCaixa bit = 0,
+@PorPeriodo bit = 0,
+@PorOperador bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Sangrias Local]
+-- the tills' withdrawals of the period (with till, period and operator when asked);
+-- @SelecaoLojas: the screen's store condition (e.g. ([Loja] = 1 OR [Loja] = 3))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT [Automatico], [Data Caixa] AS [Data], [Nº Cupom], [Valor Total] AS [Valor Total], [Credor], '
+  + CASE WHEN @PorCaixa = 1 THEN N'[Nº Caixa] AS [CX], ' ELSE N'' END
+  + CASE WHEN @PorPeriodo = 1 THEN N'[Período] AS [Período], ' ELSE N'' END
+  + CASE WHEN @PorOperador = 1 THEN N'[Operador] AS [Operador], ' ELSE N'' END
+  + N'[Loja] FROM [Caixa] WHERE [Sangria] = 1 AND [Data Caixa] >= @I AND [Data Caixa] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_38_PedidoReimpresso]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@SelecaoLojas varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [pedido] WHERE [Data Movimento ECF] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- the bills printed again in the period; @SelecaoLojas: the screen's store condition (e.g. (Loja =1 or Loja =3))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT [Data Caixa], [Período], [Operador], [Data/Hora Reimpressão], [Nº Cupom], [Valor], [Loja]
+FROM (SELECT [Data Caixa], [Período], [Operador], [Data/Hora Reimpressão], [Nº Cupom], [Valor], [Código Loja] AS [Loja] FROM [Contas Reimpressas]) R
+WHERE [Data Caixa] >= @I AND [Data Caixa] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+ORDER BY [Loja], [Data Caixa], [Data/Hora Reimpressão]'
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_39_ContasCanceladas]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@SelecaoLojasC varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Lojas varchar(4000) = NULL,
+@IncluirNFCe bit = 0
 AS
-SELECT * FROM [Contas Canceladas] WHERE [Data Caixa] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- the bills cancelled in the period in the stores of @Lojas (codes separated by commas, e.g. 1,3), with the customer and,
+-- when asked, the NFC-e the bill had
+SELECT C.[Data Caixa], C.[Período], C.[Nº Caixa], C.[Operador], C.[Nº Cupom], C.[Motivo], C.[Data/Hora Cancelamento], C.[Mesa], C.[Valor], C.[Automatico],
+  C.[Código Cliente], K.[Nome Cliente], K.[Telefone] AS [Telefone Cliente], C.[Loja],
+  CASE WHEN @IncluirNFCe = 1 THEN (SELECT TOP 1 E.[Num_Serie_NF] FROM [ECF Log] E WHERE E.[NFCe] = 1 AND E.[Nº Cupom] = C.[Nº Cupom] AND E.[Loja] = C.[Loja]) END AS [Num_Serie_NF],
+  CASE WHEN @IncluirNFCe = 1 THEN (SELECT TOP 1 E.[num_cupom] FROM [ECF Log] E WHERE E.[NFCe] = 1 AND E.[Nº Cupom] = C.[Nº Cupom] AND E.[Loja] = C.[Loja]) END AS [NumNFCe],
+  CASE WHEN @IncluirNFCe = 1 THEN (SELECT TOP 1 E.[chave_nfe] FROM [ECF Log] E WHERE E.[NFCe] = 1 AND E.[Nº Cupom] = C.[Nº Cupom] AND E.[Loja] = C.[Loja]) END AS [chave_nfe],
+  CASE WHEN @IncluirNFCe = 1 THEN (SELECT TOP 1 E.[Protocolo_NFe] FROM [ECF Log] E WHERE E.[NFCe] = 1 AND E.[Nº Cupom] = C.[Nº Cupom] AND E.[Loja] = C.[Loja]) END AS [PROTOCOLO],
+  CASE WHEN @IncluirNFCe = 1 THEN (SELECT TOP 1 E.[Cancelado] FROM [ECF Log] E WHERE E.[NFCe] = 1 AND E.[Nº Cupom] = C.[Nº Cupom] AND E.[Loja] = C.[Loja]) END AS [StatusNFCe],
+  CONVERT(varchar(255), NULL) AS [MotivoRejeicaoNFCe]
+FROM [Contas Canceladas] C
+LEFT JOIN [Clientes] K ON K.[Código Cliente] = C.[Código Cliente] AND CONVERT(varchar(100), K.[Loja]) = C.[Loja Cliente]
+WHERE C.[Data Caixa] >= @DataInicio AND C.[Data Caixa] <= @DataFim
+  AND CHARINDEX(',' + CONVERT(varchar(20), C.[Loja]) + ',', ',' + REPLACE(ISNULL(@Lojas, ''), ' ', '') + ',') > 0
+ORDER BY C.[Loja], C.[Data Caixa], C.[Data/Hora Cancelamento]
 GO
 CREATE PROCEDURE [Proc_Rel_41_Inventario]
 @DtI varchar(255) = NULL,
