@@ -3516,7 +3516,10 @@ CREATE TABLE [Giro de Mesas] (
 [Faturamento] varchar(100) NULL,
 [Data Caixa] datetime NULL,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Loja] int NULL,
+[Período] varchar(100) NULL,
+[Nº Caixa] int NULL
 )
 GO
 CREATE TABLE [Grupo Subgrupo] (
@@ -13451,61 +13454,137 @@ WHERE C.[Data Caixa] >= @DataInicio AND C.[Data Caixa] <= @DataFim
 ORDER BY C.[Loja], C.[Data Caixa], C.[Data/Hora Cancelamento]
 GO
 CREATE PROCEDURE [Proc_Rel_41_Inventario]
-@DtI varchar(255) = NULL,
-@DtF varchar(255) = NULL,
-@SelecaoLojaC varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Inventario]
+-- the stock counts of the period with the difference each found, per product and stock room;
+-- @SelecaoLojas: the screen's store condition on I (e.g. (I.Loja =1))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT I.[Loja], I.[Código Inventario], I.[Operador], I.[Data], E.[Grupo], E.[Subgrupo], I.[Código Produto], E.[Nome Produto],
+I.[Inventário], I.[Estoque], I.[Diferença], ISNULL(I.[Unidade], E.[Unidade]) AS [Unidade], I.[Valor], I.[Motivo],
+CAST(I.[Código Estoque] AS nvarchar(20)) + '' - '' + ISNULL(EC.[Nome Estoque], ''ESTOQUE CENTRAL'') AS [Código Estoque]
+FROM [Inventario] I LEFT OUTER JOIN [Estoque] E ON I.[Código Produto] = E.[Código Produto] AND I.[Loja] = E.[Loja]
+LEFT OUTER JOIN [Estoque Cadastro] EC ON I.[Código Estoque] = EC.[Código Estoque] AND I.[Loja] = EC.[Loja]
+WHERE I.[Data] >= @I AND I.[Data] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+ORDER BY I.[Código Produto]'
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_42_TransferenciaEstoqueLoja]
-@StrDataInicio datetime = NULL,
-@strdataFim datetime = NULL,
-@Origem bit = NULL,
-@Destino bit = NULL,
-@Data datetime = NULL,
-@Operador varchar(255) = NULL,
-@Transferência bit = NULL,
-@Grupo bit = NULL,
-@Subgrupo bit = NULL,
-@PrecoUn bit = NULL,
-@x01SelecaoLojaC varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@PorOrigem bit = 0,
+@PorDestino bit = 0,
+@PorData bit = 0,
+@PorOperador bit = 0,
+@PorTransferencia bit = 0,
+@PorGrupo bit = 0,
+@PorSubgrupo bit = 0,
+@PorPreco bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Transferencia Estoques] WHERE [Data] BETWEEN @StrDataInicio AND @strdataFim
+-- the stock sent from store to store in the period, summed per product and per each column the screen asks for;
+-- @SelecaoLojas: the screen's store condition on T (e.g. (T.Loja = 1 OR T.Loja = 2))
+DECLARE @Colunas nvarchar(1000), @Comando nvarchar(4000)
+SET @Colunas = CASE WHEN @PorOrigem = 1 THEN N'T.[Loja], ' ELSE N'' END
+  + CASE WHEN @PorDestino = 1 THEN N'T.[Loja Destino], ' ELSE N'' END
+  + CASE WHEN @PorData = 1 THEN N'T.[Data], ' ELSE N'' END
+  + CASE WHEN @PorOperador = 1 THEN N'T.[Operador], ' ELSE N'' END
+  + CASE WHEN @PorTransferencia = 1 THEN N'T.[Código Transferencia], ' ELSE N'' END
+  + CASE WHEN @PorGrupo = 1 THEN N'E.[Grupo], ' ELSE N'' END
+  + CASE WHEN @PorSubgrupo = 1 THEN N'E.[Subgrupo], ' ELSE N'' END
+  + CASE WHEN @PorPreco = 1 THEN N'T.[Preço], ' ELSE N'' END
+  + N'T.[Código Produto], E.[Nome Produto], E.[Unidade]'
+SET @Comando = N'SELECT ' + @Colunas + N', SUM(T.[Quantidade]) AS [Quantidade], SUM(T.[Valor]) AS [Valor]
+FROM [Transferencia Estoques] T LEFT OUTER JOIN [Estoque] E ON T.[Código Produto] = E.[Código Produto] AND T.[Loja] = E.[Loja]
+WHERE T.[Data] >= @I AND T.[Data] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N' AND T.[Transferência Loja] = 1
+GROUP BY ' + @Colunas
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_43_TransferenciaEstoque]
 @DataInicio datetime = NULL,
 @DataFim datetime = NULL,
-@Loja int = NULL,
-@Origem bit = NULL,
-@Destino bit = NULL,
-@Data datetime = NULL,
-@Operador varchar(255) = NULL,
-@Transferência bit = NULL,
-@Grupo bit = NULL,
-@Subgrupo bit = NULL,
-@PrecoUn bit = NULL,
-@x01SelecaoLojaC varchar(255) = NULL
+@PorLoja bit = 0,
+@PorOrigem bit = 0,
+@PorDestino bit = 0,
+@PorData bit = 0,
+@PorOperador bit = 0,
+@PorTransferencia bit = 0,
+@PorGrupo bit = 0,
+@PorSubgrupo bit = 0,
+@PorPreco bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Transferencia Estoques] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data] BETWEEN @DataInicio AND @DataFim
+-- the stock moved between a store's stock rooms in the period, summed per product and per each column the screen asks for;
+-- @SelecaoLojas: the screen's store condition on T (e.g. (T.Loja = 1))
+DECLARE @Colunas nvarchar(1500), @Grupos nvarchar(1500), @Comando nvarchar(4000)
+SET @Colunas = CASE WHEN @PorLoja = 1 THEN N'T.[Loja], ' ELSE N'' END
+  + CASE WHEN @PorOrigem = 1 THEN N'CAST(T.[Código Estoque Origem] AS nvarchar(20)) + '' - '' + ISNULL(EO.[Nome Estoque], ''ESTOQUE CENTRAL'') AS [Estoque Origem], ' ELSE N'' END
+  + CASE WHEN @PorDestino = 1 THEN N'CAST(T.[Código Estoque Destino] AS nvarchar(20)) + '' - '' + ED.[Nome Estoque] AS [Estoque Destino], ' ELSE N'' END
+SET @Grupos = CASE WHEN @PorLoja = 1 THEN N'T.[Loja], ' ELSE N'' END
+  + CASE WHEN @PorOrigem = 1 THEN N'T.[Código Estoque Origem], EO.[Nome Estoque], ' ELSE N'' END
+  + CASE WHEN @PorDestino = 1 THEN N'T.[Código Estoque Destino], ED.[Nome Estoque], ' ELSE N'' END
+DECLARE @Demais nvarchar(500)
+SET @Demais = CASE WHEN @PorData = 1 THEN N'T.[Data], ' ELSE N'' END
+  + CASE WHEN @PorOperador = 1 THEN N'T.[Operador], ' ELSE N'' END
+  + CASE WHEN @PorTransferencia = 1 THEN N'T.[Código Transferencia], ' ELSE N'' END
+  + CASE WHEN @PorGrupo = 1 THEN N'E.[Grupo], ' ELSE N'' END
+  + CASE WHEN @PorSubgrupo = 1 THEN N'E.[Subgrupo], ' ELSE N'' END
+  + CASE WHEN @PorPreco = 1 THEN N'T.[Preço], ' ELSE N'' END
+  + N'T.[Código Produto], E.[Nome Produto], E.[Unidade]'
+SET @Comando = N'SELECT ' + @Colunas + @Demais + N', SUM(T.[Quantidade]) AS [Quantidade], SUM(T.[Valor]) AS [Valor]
+FROM [Transferencia Estoques] T LEFT OUTER JOIN [Estoque] E ON T.[Código Produto] = E.[Código Produto] AND T.[Loja] = E.[Loja]
+LEFT OUTER JOIN [Estoque Cadastro] EO ON T.[Código Estoque Origem] = EO.[Código Estoque] AND T.[Loja] = EO.[Loja]
+LEFT OUTER JOIN [Estoque Cadastro] ED ON T.[Código Estoque Destino] = ED.[Código Estoque] AND T.[Loja] = ED.[Loja]
+WHERE T.[Data] >= @I AND T.[Data] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N' AND T.[Transferência] = 1
+GROUP BY ' + @Grupos + @Demais
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_48_GiroMesa]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@Licenca_Multilojas bit = NULL,
-@Data_Caixa datetime = NULL,
-@Periodo bit = NULL,
-@Caixa bit = NULL,
-@x01SelecaoLojasC varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@PorLoja bit = 0,
+@PorDataCaixa bit = 0,
+@PorPeriodo bit = 0,
+@PorCaixa bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Giro de Mesas] WHERE [Data Caixa] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- how many times each table turned in the period and what it billed (per store, till day, period and till when asked);
+-- @SelecaoLojas: the screen's store condition on G (e.g. (G.Loja = 1))
+DECLARE @Grupos nvarchar(500), @Comando nvarchar(4000)
+SET @Grupos = CASE WHEN @PorLoja = 1 THEN N'G.[Loja], ' ELSE N'' END
+  + CASE WHEN @PorDataCaixa = 1 THEN N'G.[Data Caixa], ' ELSE N'' END
+  + CASE WHEN @PorPeriodo = 1 THEN N'G.[Período], ' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N'G.[Nº Caixa], ' ELSE N'' END + N'G.[Mesa]'
+SET @Comando = N'SELECT ' + @Grupos + N', COUNT(G.[Mesa]) AS [Giro], SUM(G.[Faturamento]) AS [Faturamento], SUM(G.[Faturamento]) / COUNT(G.[Mesa]) AS [Faturamento Medio]
+FROM [Giro de Mesas] G
+WHERE G.[Data Caixa] >= @I AND G.[Data Caixa] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+GROUP BY ' + @Grupos
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_50_FechamentoRecebidoFTP]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@Detalhe bit = NULL,
-@SelecaoLojas varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Detalhe bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Fechamento de Caixa] WHERE [Data/Hora Abertura] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- the till closings received from the stores in the period: in detail from the imported closings (@Detalhe),
+-- else from the list of closings received; @SelecaoLojas: the screen's store condition (e.g. (Loja = 1))
+DECLARE @Comando nvarchar(4000)
+IF @Detalhe = 1
+  SET @Comando = N'SELECT [Loja], [Nº Caixa], [Data/Hora Abertura], [Contador], [Período Abertura], [Operador Abertura], [Troco], [Valor Total],
+[Data/Hora Fechamento], [Operador Fechamento], [Data Movimento], [Importado]
+FROM [Fechamento de Caixa]
+WHERE [Data/Hora Abertura] >= @I AND [Data/Hora Abertura] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N' AND [Importado] = 1
+GROUP BY [Loja], [Nº Caixa], [Data/Hora Abertura], [Contador], [Período Abertura], [Operador Abertura], [Troco], [Valor Total], [Data/Hora Fechamento], [Operador Fechamento], [Data Movimento], [Importado]
+ORDER BY [Loja], [Nº Caixa], [Data/Hora Abertura], [Contador]'
+ELSE
+  SET @Comando = N'SELECT [Loja], [Nº Caixa], [Data Caixa] AS [Data/Hora Abertura], [Nº Fechamento] AS [Contador], [Período] AS [Período Abertura]
+FROM [Fechamentos Recebidos]
+WHERE [Data Caixa] >= @I AND [Data Caixa] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+GROUP BY [Loja], [Nº Caixa], [Data Caixa], [Nº Fechamento], [Período]
+ORDER BY [Loja], [Nº Caixa], [Data Caixa], [Nº Fechamento], [Período]'
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_54_ProdutoOperador]
 @Promo_Data_Inicio datetime = NULL,
