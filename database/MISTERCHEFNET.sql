@@ -4936,6 +4936,7 @@ CREATE TABLE [pedido] (
 [MesaOriginal] varchar(100) NULL,
 [Contador] int IDENTITY(1,1) NOT NULL,
 [Numero Sequencia] int NULL,
+[DT_RETORNO] datetime NULL,
 CONSTRAINT [PK_pedido] PRIMARY KEY ([Contador])
 )
 GO
@@ -5509,7 +5510,8 @@ CREATE TABLE [Produto] (
 [Código CST] int NULL,
 [Nome CST] varchar(100) NULL,
 [ObrigatoriedadeInformacoesFiscais] bit NULL DEFAULT 0,
-[TipoCalculoPadrao] int NULL
+[TipoCalculoPadrao] int NULL,
+[Código Adicional] int NULL
 )
 GO
 CREATE TABLE [Produto Cortesia Cliente] (
@@ -13587,45 +13589,104 @@ ORDER BY [Loja], [Nº Caixa], [Data Caixa], [Nº Fechamento], [Período]'
 EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_54_ProdutoOperador]
-@Promo_Data_Inicio datetime = NULL,
-@Promo_Data_Fim datetime = NULL,
-@Loja int = NULL,
-@Setor varchar(255) = NULL,
-@Data_Caixa datetime = NULL,
-@ChkPeriodo bit = NULL,
-@Caixa int = NULL,
-@Grupo varchar(255) = NULL,
-@SubGrupo varchar(255) = NULL,
-@x01SelecaoLojaC varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@PorLoja bit = 0,
+@PorSetor bit = 0,
+@PorDataCaixa bit = 0,
+@PorPeriodo bit = 0,
+@PorCaixa bit = 0,
+@PorGrupo bit = 0,
+@PorSubgrupo bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the products each attendant sold in the period (per store, sector, till day, period, till, group and subgroup when asked);
+-- @SelecaoLojas: the screen's store condition on C (e.g. (C.Loja = 1))
+DECLARE @Grupos nvarchar(1000), @Comando nvarchar(4000)
+SET @Grupos = N'C.[Operador Venda], '
+  + CASE WHEN @PorLoja = 1 THEN N'C.[Loja], ' ELSE N'' END
+  + CASE WHEN @PorSetor = 1 THEN N'C.[Setor], ' ELSE N'' END
+  + CASE WHEN @PorDataCaixa = 1 THEN N'C.[Data Caixa], ' ELSE N'' END
+  + CASE WHEN @PorPeriodo = 1 THEN N'C.[Período], ' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N'C.[Nº Caixa], ' ELSE N'' END
+  + CASE WHEN @PorGrupo = 1 THEN N'C.[Grupo], ' ELSE N'' END
+  + CASE WHEN @PorSubgrupo = 1 THEN N'C.[Subgrupo], ' ELSE N'' END
+  + N'C.[Código Produto], C.[Nome Produto]'
+SET @Comando = N'SELECT ' + @Grupos + N', SUM(C.[Quantidade]) AS [Quantidade], SUM(C.[Quantidade] * C.[Preço]) AS [Valor], C.[Unidade]
+FROM [Produto] C
+WHERE C.[Data Caixa] >= @I AND C.[Data Caixa] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N' AND ISNULL(C.[Composição], 0) = 0
+GROUP BY ' + @Grupos + N', C.[Unidade]'
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_6_FluxoCaixa]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@SelecaoLojas varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Fluxo de Caixa] WHERE [Data] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- the unpaid bills of the period summed per due date, which the cash-flow screen lays out day by day;
+-- @SelecaoLojas: the screen's store condition (e.g. (Loja =1 or C.Loja =3), only its first alias taken off)
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT C.[Data Vencimento], SUM(C.[Valor]) AS [Valor] FROM [Contas a Pagar] C
+WHERE ISNULL(C.[Pagamento], 0) = 0 AND ISNULL(C.[Deletado], 0) = 0 AND C.[Data Vencimento] >= @I AND C.[Data Vencimento] <= @F AND '
+  + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+GROUP BY C.[Data Vencimento] ORDER BY C.[Data Vencimento]'
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_74_VendaProdutoAdicional]
 @DataInicio datetime = NULL,
 @DataFim datetime = NULL,
-@loja int = NULL,
-@DataCaixa bit = NULL,
-@Caixa bit = NULL,
-@Grupo varchar(255) = NULL,
-@Subgrupo varchar(255) = NULL,
-@infoGrupos varchar(255) = NULL
+@PorLoja bit = 0,
+@PorDataCaixa bit = 0,
+@PorCaixa bit = 0,
+@PorGrupo bit = 0,
+@PorSubgrupo bit = 0,
+@FiltroGrupos varchar(4000) = NULL,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@loja IS NULL OR [loja] = @loja) AND [Data/Hora] BETWEEN @DataInicio AND @DataFim
+-- the extras sold with each product in the period (per store, till day, till, group and subgroup when asked);
+-- @FiltroGrupos: the screen's condition on the chosen groups and subgroups of E, starting with AND (or empty);
+-- @SelecaoLojas: the screen's store condition on P (e.g. (P.Loja = 1))
+DECLARE @Grupos nvarchar(1000), @Colunas nvarchar(1000), @Comando nvarchar(4000)
+SET @Colunas = CASE WHEN @PorLoja = 1 THEN N'CAST(P.[Loja] AS nvarchar(20)) + ''-'' + L.[Nome Loja] AS [Loja], ' ELSE N'' END
+  + CASE WHEN @PorDataCaixa = 1 THEN N'P.[Data Caixa], ' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N'P.[Nº Caixa], ' ELSE N'' END
+  + CASE WHEN @PorGrupo = 1 THEN N'E.[Grupo], ' ELSE N'' END
+  + CASE WHEN @PorSubgrupo = 1 THEN N'E.[Subgrupo], ' ELSE N'' END
+SET @Grupos = CASE WHEN @PorLoja = 1 THEN N'P.[Loja], L.[Nome Loja], ' ELSE N'' END
+  + CASE WHEN @PorDataCaixa = 1 THEN N'P.[Data Caixa], ' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N'P.[Nº Caixa], ' ELSE N'' END
+  + CASE WHEN @PorGrupo = 1 THEN N'E.[Grupo], ' ELSE N'' END
+  + CASE WHEN @PorSubgrupo = 1 THEN N'E.[Subgrupo], ' ELSE N'' END
+SET @Comando = N'SELECT ' + @Colunas + N'E.[Código Produto] AS [Código Produto], E.[Nome Produto] AS [Produto], P.[Código Produto] AS [Código Adicional],
+P.[Nome Produto] AS [Adicional], SUM(P.[Quantidade]) AS [Quantidade], SUM(P.[Quantidade] * P.[Preço]) AS [Valor]
+FROM [Produto] P INNER JOIN [Estoque] E ON P.[Código Adicional] = E.[Código Produto] AND P.[Loja] = E.[Loja]
+INNER JOIN [Lojas] L ON L.[Código Loja] = P.[Loja]
+WHERE P.[Data Caixa] >= @I AND P.[Data Caixa] <= @F AND P.[Código Adicional] <> 0 AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+  + N' ' + ISNULL(@FiltroGrupos, N'') + N' AND ISNULL(P.[Composição], 0) = 0
+GROUP BY ' + @Grupos + N'E.[Código Produto], E.[Nome Produto], P.[Código Produto], P.[Nome Produto]'
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_79_ClientesComDevolucaoAtrasada]
-@Operador varchar(255) = NULL,
-@NaoDevolvidos bit = NULL,
+@CodigoUsuario int = NULL,
+@NaoDevolvidos bit = 0,
 @DataInicio datetime = NULL,
 @DataFim datetime = NULL
 AS
-SELECT * FROM [Clientes] WHERE [Data Atualização] BETWEEN @DataInicio AND @DataFim
+-- the customers of orders with loaned or consigned items (note types 2 and 3) returned after the agreed day, or still not
+-- returned and overdue (@NaoDevolvidos), with the days late; only the stores of the user @CodigoUsuario and the agreed days of
+-- the period when they are given
+SELECT C.[Nome Cliente] AS [NOME], P.[ID_PEDIDO] AS [PEDIDO],
+       DATEDIFF(day, P.[DT_RETORNO_PREVISTO], ISNULL(P.[DT_RETORNO], GETDATE())) AS [DIAS]
+FROM [pedido] P
+INNER JOIN [Clientes] C ON C.[Código Cliente] = P.[Código Cliente] AND C.[Loja] = P.[Código Loja]
+WHERE P.[SEQ_ITEM_PEDIDO] IS NULL AND P.[ID_IDENT] IS NULL AND ISNULL(P.[STATUS], 0) <> 9
+  AND EXISTS (SELECT 1 FROM [pedido_item] I WHERE I.[ID_PEDIDO] = P.[ID_PEDIDO] AND I.[ID_LOJA] = P.[ID_LOJA] AND I.[ID_TIPO_NOTA] IN (2, 3))
+  AND ((ISNULL(@NaoDevolvidos, 0) = 0 AND P.[DT_RETORNO] IS NOT NULL AND P.[DT_RETORNO] > P.[DT_RETORNO_PREVISTO])
+    OR (@NaoDevolvidos = 1 AND P.[DT_RETORNO] IS NULL AND P.[DT_RETORNO_PREVISTO] < GETDATE()))
+  AND (@DataInicio IS NULL OR P.[DT_RETORNO_PREVISTO] >= @DataInicio)
+  AND (@DataFim IS NULL OR P.[DT_RETORNO_PREVISTO] < DATEADD(day, 1, @DataFim))
+  AND (@CodigoUsuario IS NULL OR P.[Código Loja] IN (SELECT U.[Loja] FROM [loja_usuario] U WHERE U.[usuario] = @CodigoUsuario))
+ORDER BY C.[Nome Cliente], P.[ID_PEDIDO]
 GO
 CREATE PROCEDURE [Proc_Rel_91_PedidosOnline]
 @SelecaoEstadoInicio varchar(255) = NULL,
