@@ -3078,7 +3078,15 @@ GO
 CREATE TABLE [EstoqueCOFINS] (
 [DataExclusao] datetime NULL,
 [OperadorExclusao] varchar(100) NULL,
-[LOJA] int NULL
+[LOJA] int NULL,
+[Guid] varchar(50) NULL,
+[Código Produto] float NULL,
+[CST_COFINS] varchar(100) NULL,
+[COFINS] decimal(18,4) NULL,
+[COFINS_VALOR] decimal(18,4) NULL,
+[COFINS_TIPO_CALCULO] varchar(100) NULL,
+[DataInclusao] datetime NULL,
+[OperadorInclusao] varchar(100) NULL
 )
 GO
 CREATE TABLE [EstoqueFornecedores] (
@@ -3107,7 +3115,15 @@ GO
 CREATE TABLE [EstoquePIS] (
 [DataExclusao] datetime NULL,
 [OperadorExclusao] varchar(100) NULL,
-[LOJA] int NULL
+[LOJA] int NULL,
+[Guid] varchar(50) NULL,
+[Código Produto] float NULL,
+[CST_PIS] varchar(100) NULL,
+[PIS] decimal(18,4) NULL,
+[PIS_valor] decimal(18,4) NULL,
+[PIS_Tipo_Calculo] varchar(100) NULL,
+[DataInclusao] datetime NULL,
+[OperadorInclusao] varchar(100) NULL
 )
 GO
 CREATE TABLE [FaseConsumoMesa] (
@@ -5519,7 +5535,9 @@ CREATE TABLE [Produto Cortesia Cliente] (
 [Quantidade] decimal(18,4) NULL,
 [Código Cliente] int NULL,
 [Loja Cliente] decimal(18,4) NULL,
-[Entregue] bit NULL DEFAULT 0
+[Entregue] bit NULL DEFAULT 0,
+[Data Caixa] datetime NULL,
+[Operador] varchar(100) NULL
 )
 GO
 CREATE TABLE [Produto Local] (
@@ -5731,7 +5749,11 @@ CREATE TABLE [ProdutoHappyHour] (
 [DataTermino] datetime NULL,
 [PrecoDesconto] decimal(18,4) NULL,
 [DescontoEmPercentual] decimal(18,4) NULL,
-[LancarProximoPedido] varchar(100) NULL
+[LancarProximoPedido] varchar(100) NULL,
+[CodProdutoHappyHour] int NULL,
+[DataInicio] datetime NULL,
+[HoraInicio] varchar(10) NULL,
+[HoraTermino] varchar(10) NULL
 )
 GO
 CREATE TABLE [Promoções] (
@@ -13700,18 +13722,44 @@ AS
 SELECT * FROM [Cartões Pagos]
 GO
 CREATE PROCEDURE [Procura_Cartoes_Pagos_Filtra_Grade]
-@CriterioBusca varchar(255) = NULL,
-@DigiteAqui decimal(18,4) = NULL,
-@p3 bit = NULL
+@CriterioBusca varchar(50) = NULL,
+@DigiteAqui varchar(100) = NULL,
+@Parcial bit = 0
 AS
+-- the paid cards found by the criterion the screen shows ("Nº Cartão", "Nome", "Telefone", "RG"); @Parcial: the text is a
+-- LIKE pattern (the screen wraps it in %), else the card number itself
 SELECT * FROM [Cartões Pagos]
+WHERE (@CriterioBusca = 'Nº Cartão' AND ((ISNULL(@Parcial, 0) = 0 AND [Cartão] = CONVERT(decimal(18,4), @DigiteAqui)) OR (@Parcial = 1 AND CONVERT(varchar(30), CONVERT(bigint, [Cartão])) LIKE @DigiteAqui)))
+   OR (@CriterioBusca = 'Nome' AND [Nome Cliente] LIKE @DigiteAqui)
+   OR (@CriterioBusca = 'Telefone' AND [Telefone] LIKE @DigiteAqui)
+   OR (@CriterioBusca = 'RG' AND [RG] LIKE @DigiteAqui)
+ORDER BY [Data Caixa] DESC, [Cartão]
 GO
 CREATE PROCEDURE [Produto_]
-@TipoTabela varchar(255) = NULL,
+@TipoTabela varchar(20) = NULL,
+@Codigo float = NULL,
 @Loja int = NULL,
-@Loja_Destino_Pedido varchar(255) = NULL
+@LojaDestino int = NULL,
+@Operador varchar(100) = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@Loja_Destino_Pedido IS NULL OR [Loja Destino Pedido] = @Loja_Destino_Pedido)
+-- copies one product's tax settings of one kind (@TipoTabela: PIS, Cofins or IPI) from store @Loja to store @LojaDestino,
+-- the copy the product register asks for under the name Produto_<kind>_Copia_Loja
+IF @TipoTabela = 'PIS'
+    UPDATE D SET D.[PIS] = O.[PIS], D.[PIS_valor] = O.[PIS_valor], D.[PIS_Tipo_Calculo] = O.[PIS_Tipo_Calculo], D.[CST_PIS] = O.[CST_PIS],
+      D.[PIS_Valor_Entrada] = O.[PIS_Valor_Entrada], D.[PIS_Per_Entrada] = O.[PIS_Per_Entrada], D.[PIS_Tipo_Calculo_Entrada] = O.[PIS_Tipo_Calculo_Entrada],
+      D.[CST_PIS_Entrada] = O.[CST_PIS_Entrada], D.[Operador] = @Operador, D.[Data Atualização] = GETDATE()
+    FROM [Estoque] D INNER JOIN [Estoque] O ON O.[Código Produto] = D.[Código Produto] AND O.[Loja] = @Loja
+    WHERE D.[Código Produto] = @Codigo AND D.[Loja] = @LojaDestino
+IF @TipoTabela = 'Cofins'
+    UPDATE D SET D.[COFINS] = O.[COFINS], D.[COFINS_VALOR] = O.[COFINS_VALOR], D.[COFINS_TIPO_CALCULO] = O.[COFINS_TIPO_CALCULO], D.[CST_COFINS] = O.[CST_COFINS],
+      D.[COFINS_Valor_Entrada] = O.[COFINS_Valor_Entrada], D.[COFINS_Per_Entrada] = O.[COFINS_Per_Entrada], D.[COFINS_Tipo_Calculo_Entrada] = O.[COFINS_Tipo_Calculo_Entrada],
+      D.[CST_COFINS_Entrada] = O.[CST_COFINS_Entrada], D.[Operador] = @Operador, D.[Data Atualização] = GETDATE()
+    FROM [Estoque] D INNER JOIN [Estoque] O ON O.[Código Produto] = D.[Código Produto] AND O.[Loja] = @Loja
+    WHERE D.[Código Produto] = @Codigo AND D.[Loja] = @LojaDestino
+IF @TipoTabela = 'IPI'
+    UPDATE D SET D.[IPI] = O.[IPI], D.[Operador] = @Operador, D.[Data Atualização] = GETDATE()
+    FROM [Estoque] D INNER JOIN [Estoque] O ON O.[Código Produto] = D.[Código Produto] AND O.[Loja] = @Loja
+    WHERE D.[Código Produto] = @Codigo AND D.[Loja] = @LojaDestino
 GO
 CREATE PROCEDURE [Produto_COFINS_Seleciona]
 @Código int = NULL
@@ -13720,14 +13768,15 @@ SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
 GO
 CREATE PROCEDURE [Produto_Cortesia_Cliente_Inserir]
 @Código_Cliente int = NULL,
-@Loja_Cliente decimal(18,4) = NULL,
-@GetRowCellDisplayText varchar(255) = NULL,
-@GetRowCellDisplayText2 varchar(255) = NULL,
-@ConfigDataCaixa datetime = NULL,
-@p6 bit = NULL,
-@ConfigUsuarioNome varchar(255) = NULL
+@Loja_Cliente int = NULL,
+@Código_Produto float = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Data_Caixa datetime = NULL,
+@Entregue bit = NULL,
+@Operador varchar(100) = NULL
 AS
-INSERT INTO [Produto Cortesia Cliente] ([Código Cliente], [Loja Cliente]) VALUES (@Código_Cliente, @Loja_Cliente)
+INSERT INTO [Produto Cortesia Cliente] ([Código Cliente], [Loja Cliente], [Código Produto], [Quantidade], [Data Caixa], [Entregue], [Operador])
+VALUES (@Código_Cliente, @Loja_Cliente, @Código_Produto, @Quantidade, @Data_Caixa, @Entregue, @Operador)
 GO
 CREATE PROCEDURE [PRODUTO_IDENTIFICADORES_SELECT]
 @ID_PEDIDO int = NULL,
@@ -13804,9 +13853,17 @@ WHERE n.[Loja] = @COD_LOJA
 ORDER BY n.[COD_IDENT]
 GO
 CREATE PROCEDURE [Produto_PIS_COFINS_Copiar_Multiplos]
-@Operador varchar(255) = NULL
+@Operador varchar(100) = NULL
 AS
-SELECT * FROM [Produto]
+-- when several PIS/COFINS settings per product are switched on, each product's own setting becomes its first entry
+INSERT INTO [EstoquePIS] ([Guid], [LOJA], [Código Produto], [CST_PIS], [PIS], [PIS_valor], [PIS_Tipo_Calculo], [DataInclusao], [OperadorInclusao])
+SELECT CONVERT(varchar(50), NEWID()), E.[Loja], E.[Código Produto], E.[CST_PIS], E.[PIS], E.[PIS_valor], E.[PIS_Tipo_Calculo], GETDATE(), @Operador
+FROM [Estoque] E
+WHERE NOT EXISTS (SELECT 1 FROM [EstoquePIS] P WHERE P.[LOJA] = E.[Loja] AND P.[Código Produto] = E.[Código Produto] AND P.[DataExclusao] IS NULL)
+INSERT INTO [EstoqueCOFINS] ([Guid], [LOJA], [Código Produto], [CST_COFINS], [COFINS], [COFINS_VALOR], [COFINS_TIPO_CALCULO], [DataInclusao], [OperadorInclusao])
+SELECT CONVERT(varchar(50), NEWID()), E.[Loja], E.[Código Produto], E.[CST_COFINS], E.[COFINS], E.[COFINS_VALOR], E.[COFINS_TIPO_CALCULO], GETDATE(), @Operador
+FROM [Estoque] E
+WHERE NOT EXISTS (SELECT 1 FROM [EstoqueCOFINS] C WHERE C.[LOJA] = E.[Loja] AND C.[Código Produto] = E.[Código Produto] AND C.[DataExclusao] IS NULL)
 GO
 CREATE PROCEDURE [Produto_PIS_Seleciona]
 @Código int = NULL
@@ -13861,16 +13918,28 @@ AS
 INSERT INTO [ProdutoHappyHour] ([CodProdutoPai], [Abate Produto Happy Hour], [CodLoja], [SegundaFeira], [TercaFeira], [QuartaFeira], [QuintaFeira], [SextaFeira], [Sabado], [Domingo], [Promo Data Inicio], [DataTermino], [PrecoDesconto], [DescontoEmPercentual], [SomenteUmProduto], [LancarProximoPedido]) VALUES (@CodProdutoPai, @CodProdutoHappyHour, @CodLoja, @SegundaFeira, @TercaFeira, @QuartaFeira, @QuintaFeira, @SextaFeira, @Sabado, @Domingo, @DataInicio, @DataTermino, @PrecoDesconto, @DescontoEmPercentual, @SomenteUmProduto, @LancarProximoPedido)
 GO
 CREATE PROCEDURE [ProdutoHappyHour_Select]
-@Codigo decimal(18,4) = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [ProdutoHappyHour]
+-- the happy-hour products of a product, for its register's grid
+SELECT H.[CodProdutoHappyHour] AS [CodigoProduto], E.[Nome Produto] AS [NomeProduto], H.[DataInicio], H.[DataTermino], H.*
+FROM [ProdutoHappyHour] H
+LEFT JOIN [Estoque] E ON E.[Código Produto] = H.[CodProdutoHappyHour] AND E.[Loja] = H.[CodLoja]
+WHERE H.[CodProdutoPai] = @Codigo AND H.[CodLoja] = @Loja
 GO
 CREATE PROCEDURE [ProdutoHappyHour_SelectALL]
 @CodProdutoPai int = NULL,
-@CodProdutoHappyHour varchar(255) = NULL,
+@CodProdutoHappyHour int = NULL,
 @CodLoja int = NULL
 AS
-SELECT * FROM [ProdutoHappyHour]
+-- a product's happy-hour products and their conditions (all of them, or the one of @CodProdutoHappyHour)
+SELECT H.[CodProdutoPai], H.[CodProdutoHappyHour], E.[Nome Produto] AS [NomeProduto], E.[Grupo], E.[Subgrupo] AS [SubGrupo], H.[CodLoja],
+  H.[SegundaFeira], H.[TercaFeira], H.[QuartaFeira], H.[QuintaFeira], H.[SextaFeira], H.[Sabado], H.[Domingo],
+  H.[DataInicio], H.[HoraInicio], H.[DataTermino], H.[HoraTermino], H.[PrecoDesconto], H.[DescontoEmPercentual], H.[SomenteUmProduto], H.[LancarProximoPedido]
+FROM [ProdutoHappyHour] H
+LEFT JOIN [Estoque] E ON E.[Código Produto] = H.[CodProdutoHappyHour] AND E.[Loja] = H.[CodLoja]
+WHERE H.[CodProdutoPai] = @CodProdutoPai AND H.[CodLoja] = @CodLoja
+  AND (@CodProdutoHappyHour IS NULL OR H.[CodProdutoHappyHour] = @CodProdutoHappyHour)
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP]
 @Codigo varchar(20) = '0',
