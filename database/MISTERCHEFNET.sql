@@ -5127,7 +5127,17 @@ CREATE TABLE [Pedidos Cancelados] (
 [Data/Hora Exclusão] datetime NULL,
 [Numero Sequencia] int NULL,
 [Período] varchar(100) NULL,
-[Nº Cupom] int NULL
+[Nº Cupom] int NULL,
+[Data/Hora Venda] datetime NULL,
+[Comanda] int NULL,
+[Impresso] bit NULL,
+[Local Impressão] varchar(100) NULL,
+[Item Cupom] int NULL,
+[Socio Torcedor] bit NULL,
+[GuidVenda] varchar(50) NULL,
+[GuidNfe] varchar(50) NULL,
+[Nº Serie ECF] varchar(100) NULL,
+[COO] int NULL
 )
 GO
 CREATE TABLE [Pedidos Cancelados ECF] (
@@ -5137,7 +5147,9 @@ CREATE TABLE [Pedidos Cancelados ECF] (
 [Quantidade] decimal(18,4) NULL,
 [guidVenda] varchar(50) NULL,
 [Mesa] int NULL,
-[Data/Hora] datetime NULL
+[Data/Hora] datetime NULL,
+[Delivery] bit NULL,
+[Nº Cupom Entrega] int NULL
 )
 GO
 CREATE TABLE [Pedidos Cancelados Local] (
@@ -5145,7 +5157,31 @@ CREATE TABLE [Pedidos Cancelados Local] (
 [Nº Caixa] int NULL,
 [Gravar em moviment] bit NULL DEFAULT 0,
 [Operador] varchar(100) NULL,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[CÓDIGO PRODUTO] float NULL,
+[Loja] int NULL,
+[Mesa] int NULL,
+[Nome Produto] varchar(100) NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Observação] varchar(255) NULL,
+[Garçom] int NULL,
+[Situação] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
+[Data/Hora Exclusão] datetime NULL,
+[Numero Sequencia] int NULL,
+[Período] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Data/Hora Venda] datetime NULL,
+[Comanda] int NULL,
+[Impresso] bit NULL,
+[Local Impressão] varchar(100) NULL,
+[Item Cupom] int NULL,
+[Socio Torcedor] bit NULL,
+[GuidVenda] varchar(50) NULL,
+[GuidNfe] varchar(50) NULL,
+[Nº Serie ECF] varchar(100) NULL,
+[COO] int NULL
 )
 GO
 CREATE TABLE [Pedidos Compras] (
@@ -13879,16 +13915,19 @@ GO
 CREATE PROCEDURE [Produto_Seleciona_Dados_Venda]
 @Codigo_Produto_1 float = NULL,
 @Loja_2 int = NULL,
-@IncluirAdicional varchar(255) = NULL
+@IncluirAdicional bit = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Codigo_Produto_1 IS NULL OR [Código Produto] = @Codigo_Produto_1) AND (@Loja_2 IS NULL OR [Loja] = @Loja_2)
+-- unused: @IncluirAdicional (the product's row always carries its add-on limits, which the online orders ask for with it)
+SELECT * FROM [Estoque] WHERE [Código Produto] = @Codigo_Produto_1 AND [Loja] = @Loja_2
 GO
 CREATE PROCEDURE [Produto_Seleciona_Observacao]
-@mEsa decimal(18,4) = NULL,
-@ItemCondimentoQuer decimal(18,4) = NULL,
+@Mesa int = NULL,
+@Contador_Inteiros int = NULL,
 @Código_Produto float = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto)
+-- the note typed for one item of a table (its counter and product)
+SELECT [Observação], [Código Produto], [Contador Inteiros] FROM [Movimentação]
+WHERE [MESA] = @Mesa AND [Contador Inteiros] = @Contador_Inteiros AND [Código Produto] = @Código_Produto
 GO
 CREATE PROCEDURE [ProdutoHappyHour_Delete]
 @CodProdutoPai int = NULL,
@@ -14012,10 +14051,15 @@ AS
 SELECT [Código CST], [Nome CST] FROM [CST PIS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Estoque_Auxiliar]
-@Produto varchar(255) = NULL,
+@Produto float = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the product's rows in the store's other stock rooms, with each room's name
+SELECT A.[Código Estoque], ISNULL(C.[Nome Estoque], A.[Nome Estoque]) AS [Nome Estoque], A.[Código Produto], A.[Quantidade Estoque], A.[Preço Compra], A.[Valor], A.[Data Atualização], A.[Operador], A.[Loja]
+FROM [Estoque Auxiliar] A
+LEFT JOIN [Estoque Cadastro] C ON C.[Código Estoque] = A.[Código Estoque] AND C.[Loja] = A.[Loja] AND C.[Código Produto] IS NULL
+WHERE A.[Código Produto] = @Produto AND A.[Loja] = @Loja
+ORDER BY A.[Código Estoque]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Grade]
 @Loja int = NULL
@@ -14110,49 +14154,56 @@ AS
 SELECT [Código Produto] FROM [Produtos Desconto] WHERE [Código Desconto] = @CodigoDesconto AND [Código Produto] = @CodigoProduto
 GO
 CREATE PROCEDURE [Produtos_Inserir_Cancelamento]
-@Mesa decimal(18,4) = NULL,
-@Garçom decimal(18,4) = NULL,
+@Mesa int = NULL,
+@Garçom int = NULL,
 @Código_Produto float = NULL,
-@Nome_Produto varchar(255) = NULL,
+@Nome_Produto varchar(100) = NULL,
 @Quantidade decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @Data_Hora_Venda datetime = NULL,
-@Comanda varchar(255) = NULL,
-@Situação varchar(255) = NULL,
+@Comanda int = NULL,
+@Situação varchar(100) = NULL,
 @Impresso bit = NULL,
-@Local_Impressão varchar(255) = NULL,
+@Local_Impressão varchar(100) = NULL,
 @Observação varchar(255) = NULL,
-@Período varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@Período varchar(100) = NULL,
+@Operador varchar(100) = NULL,
 @Motivo varchar(255) = NULL,
 @Loja int = NULL,
-@SequenciaMesa decimal(18,4) = NULL,
+@SequenciaMesa int = NULL,
 @DataHoraExclusao datetime = NULL,
 @Data_Caixa datetime = NULL,
-@Cupom varchar(255) = NULL,
+@Cupom int = NULL,
 @TableLocal bit = NULL,
-@ItemCupom decimal(18,4) = NULL,
-@descontoSocioTorcedor decimal(18,4) = NULL,
-@GuidVenda varchar(255) = NULL,
-@null varchar(255) = NULL,
-@GuidNfe varchar(255) = NULL,
-@NumeroSerieECF varchar(255) = NULL,
-@COO varchar(255) = NULL
+@ItemCupom int = NULL,
+@SocioTorcedor bit = NULL,
+@GuidVenda varchar(50) = NULL,
+@GuidNfe varchar(50) = NULL,
+@NumeroSerieECF varchar(100) = NULL,
+@COO int = NULL
 AS
-INSERT INTO [Produto] ([Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Data/Hora Venda], [Comanda], [Situação], [Impresso], [Local Impressão], [Observação], [Período], [Operador], [Loja], [Data Caixa], [Cupom], [descontoSocioTorcedor], [GuidVenda], [GuidNfe], [COO]) VALUES (@Garçom, @Código_Produto, @Nome_Produto, @Quantidade, @Preço, @Data_Hora_Venda, @Comanda, @Situação, @Impresso, @Local_Impressão, @Observação, @Período, @Operador, @Loja, @Data_Caixa, @Cupom, @descontoSocioTorcedor, @GuidVenda, @GuidNfe, @COO)
+-- an item cancelled from a table; on a till working on its own database (@TableLocal) it goes to the local list, which the closing carries over
+IF @TableLocal = 1
+    INSERT INTO [Pedidos Cancelados Local] ([Mesa], [Garçom], [CÓDIGO PRODUTO], [Nome Produto], [Quantidade], [Preço], [Data/Hora Venda], [Comanda], [Situação], [Impresso], [Local Impressão], [Observação], [Período], [Operador], [Motivo], [Loja], [Numero Sequencia], [Data/Hora Exclusão], [Data Caixa], [Nº Cupom], [Item Cupom], [Socio Torcedor], [GuidVenda], [GuidNfe], [Nº Serie ECF], [COO])
+    VALUES (@Mesa, @Garçom, @Código_Produto, @Nome_Produto, @Quantidade, @Preço, @Data_Hora_Venda, @Comanda, @Situação, @Impresso, @Local_Impressão, @Observação, @Período, @Operador, @Motivo, @Loja, @SequenciaMesa, @DataHoraExclusao, @Data_Caixa, @Cupom, @ItemCupom, @SocioTorcedor, @GuidVenda, @GuidNfe, @NumeroSerieECF, @COO)
+ELSE
+    INSERT INTO [Pedidos Cancelados] ([Mesa], [Garçom], [CÓDIGO PRODUTO], [Nome Produto], [Quantidade], [Preço], [Data/Hora Venda], [Comanda], [Situação], [Impresso], [Local Impressão], [Observação], [Período], [Operador], [Motivo], [Loja], [Numero Sequencia], [Data/Hora Exclusão], [Data Caixa], [Nº Cupom], [Item Cupom], [Socio Torcedor], [GuidVenda], [GuidNfe], [Nº Serie ECF], [COO])
+    VALUES (@Mesa, @Garçom, @Código_Produto, @Nome_Produto, @Quantidade, @Preço, @Data_Hora_Venda, @Comanda, @Situação, @Impresso, @Local_Impressão, @Observação, @Período, @Operador, @Motivo, @Loja, @SequenciaMesa, @DataHoraExclusao, @Data_Caixa, @Cupom, @ItemCupom, @SocioTorcedor, @GuidVenda, @GuidNfe, @NumeroSerieECF, @COO)
 GO
 CREATE PROCEDURE [Produtos_Insert_Cancelamento_ECF]
-@arzMesa decimal(18,4) = NULL,
-@Código int = NULL,
-@Produto varchar(255) = NULL,
+@Mesa int = NULL,
+@Código float = NULL,
+@Produto varchar(100) = NULL,
 @Quantidade decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @HoraExclusao datetime = NULL,
 @Delivery bit = NULL,
 @Nº_Cupom_Entrega int = NULL,
-@GuidVenda varchar(255) = NULL
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [Produto] ([Código], [Produto], [Quantidade], [Preço], [Nº Cupom Entrega], [GuidVenda]) VALUES (@Código, @Produto, @Quantidade, @Preço, @Nº_Cupom_Entrega, @GuidVenda)
+-- an item cancelled on the fiscal printer's open receipt of a table (or a delivery's receipt)
+INSERT INTO [Pedidos Cancelados ECF] ([Mesa], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Data/Hora], [Delivery], [Nº Cupom Entrega], [guidVenda])
+VALUES (@Mesa, @Código, @Produto, @Quantidade, @Preço, @HoraExclusao, @Delivery, @Nº_Cupom_Entrega, @GuidVenda)
 GO
 CREATE PROCEDURE [Produtos_Pesquisa_Numerica]
 @Pesquisa varchar(255) = NULL,
