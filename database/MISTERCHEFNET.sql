@@ -5614,7 +5614,15 @@ CREATE TABLE [Produto Local] (
 [Observação] varchar(255) NULL,
 [Data Venda] datetime NULL,
 [Baixa de Estoque] bit NULL DEFAULT 0,
-[CodigoAgenteTuristico] int NULL
+[CodigoAgenteTuristico] int NULL,
+[Unidade] varchar(100) NULL,
+[Preço Venda] decimal(18,4) NULL,
+[Período] varchar(100) NULL,
+[Produto Composto] bit NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Pesável] bit NULL,
+[Dividido por] decimal(18,4) NULL,
+[Não Exibir no Cardápio] bit NULL
 )
 GO
 CREATE TABLE [Produto Marketing] (
@@ -14206,18 +14214,30 @@ INSERT INTO [Pedidos Cancelados ECF] ([Mesa], [Código Produto], [Nome Produto],
 VALUES (@Mesa, @Código, @Produto, @Quantidade, @Preço, @HoraExclusao, @Delivery, @Nº_Cupom_Entrega, @GuidVenda)
 GO
 CREATE PROCEDURE [Produtos_Pesquisa_Numerica]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(50) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the store's products whose code, stock or sale price (the criterion the screen shows) is the number typed
+SELECT * FROM [Estoque]
+WHERE [Loja] = @Loja
+  AND ((@Pesquisa = 'Código' AND [Código Produto] = @BuscaRapida)
+    OR (@Pesquisa = 'Estoque' AND [Quantidade Estoque] = @BuscaRapida)
+    OR (@Pesquisa = 'Preço Venda' AND [Preço Venda] = @BuscaRapida))
+ORDER BY [Nome Produto]
 GO
 CREATE PROCEDURE [Produtos_Pesquisa_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(50) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the store's products whose name, group or subgroup (the criterion the screen shows) is like the text typed
+SELECT * FROM [Estoque]
+WHERE [Loja] = @Loja
+  AND ((@Pesquisa = 'Nome Produto' AND [Nome Produto] LIKE @BuscaRapida)
+    OR (@Pesquisa = 'Grupo' AND [Grupo] LIKE @BuscaRapida)
+    OR (@Pesquisa = 'Subgrupo' AND [Subgrupo] LIKE @BuscaRapida))
+ORDER BY [Nome Produto]
 GO
 CREATE PROCEDURE [Produtos_Seleciona_Registro]
 @Código int = NULL,
@@ -14355,7 +14375,17 @@ CREATE PROCEDURE [Recebimento_Inserir_Composicoes]
 @TbProduto bit = NULL,
 @GuidVendaGravar varchar(50) = NULL
 AS
-INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Unidade], [Grupo], [SubGrupo], [Preço Venda], [Fornecedor], [Período], [Loja], [Contador Inteiros], [Local Impressão], [Data Caixa], [Produto Composto], [Imposto], [Tributo], [Preço Compra], [Pesável], [Dividido por], [Composição], [GuidVenda]) VALUES (@Código_Produto, @Nome_Produto, @Quantidade, @Unidade, @Grupo, @Subgrupo, @Preço_Venda, @Fornecedor, @Período, @Loja, @Contador_Inteiros, @Local_Impressão, @Data_Caixa, @Produto_Composto, @Imposto, @Tributo, @Preço_Compra, @Pesável, @Dividido_por, 1, @GuidVendaGravar)
+-- a part of a composed product sold: a sale row of the part, in the sales ([Produto]) or, on a till working alone
+-- (@TbProduto 0), in its local list; the caller builds it with the product register's procedure's argument list:
+-- unused: @Grupo_Venda @Código @Fora_de_Linha @Texto_14 @Exibir_Sob_Pedido @Vendido_Por_Kg @Custo_Por_Kg @Custo_Por_Kg_2 @Cadastro_Completo (register fields, sent blank or fixed for every part, that a sale row has no place for)
+-- unused: @Zerado @Texto_24 @Posição_Lista @Texto_27 @Teclado @Posição @Posição_2 @Tipo_Custo @Tributo_2 (likewise)
+-- unused: @ICMS @ISS @PIS @COFINS @IPI @II @IPI_Incluso @COFINS_Incluso (the register's tax flags, always sent as 0)
+IF ISNULL(@TbProduto, 1) = 1
+    INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Unidade], [Grupo], [SubGrupo], [Preço Venda], [Fornecedor], [Período], [Loja], [Contador Inteiros], [Local Impressão], [Data Caixa], [Produto Composto], [Imposto], [Tributo], [Preço Compra], [Pesável], [Dividido por], [Não Exibir no Cardápio], [Composição], [GuidVenda])
+    VALUES (@Código_Produto, @Nome_Produto, @Quantidade, @Unidade, @Grupo, @Subgrupo, @Preço_Venda, @Fornecedor, @Período, @Loja, @Contador_Inteiros, @Local_Impressão, @Data_Caixa, @Produto_Composto, @Imposto, @Tributo, @Preço_Compra, @Pesável, @Dividido_por, @Não_Exibir_no_Cardápio, 1, @GuidVendaGravar)
+ELSE
+    INSERT INTO [Produto Local] ([Código Produto], [Nome Produto], [Quantidade], [Unidade], [Grupo], [SubGrupo], [Preço Venda], [Fornecedor], [Período], [Loja], [Contador Inteiros], [Local Impressão], [Data Caixa], [Produto Composto], [Imposto], [Tributo], [Preço Compra], [Pesável], [Dividido por], [Não Exibir no Cardápio], [Composição], [GuidVenda])
+    VALUES (@Código_Produto, @Nome_Produto, @Quantidade, @Unidade, @Grupo, @Subgrupo, @Preço_Venda, @Fornecedor, @Período, @Loja, @Contador_Inteiros, @Local_Impressão, @Data_Caixa, @Produto_Composto, @Imposto, @Tributo, @Preço_Compra, @Pesável, @Dividido_por, @Não_Exibir_no_Cardápio, 1, @GuidVendaGravar)
 GO
 CREATE PROCEDURE [Recebimento_Inserir_Produto]
 @consultaCupom varchar(255) = NULL,
