@@ -5584,7 +5584,7 @@ CREATE TABLE [Produto Local] (
 [Local Impressão] varchar(100) NULL,
 [Nome Produto] varchar(100) NULL,
 [Preço] decimal(18,4) NULL,
-[Tributo] decimal(18,4) NULL,
+[Tributo] varchar(100) NULL,
 [Imposto] decimal(18,4) NULL,
 [Quantidade] decimal(18,4) NULL,
 [Código Cliente] int NULL,
