@@ -14521,25 +14521,38 @@ INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Operador], [Quantidad
 VALUES (@Código_Produto, @Nome_Produto, @Operador, @Quantidade, @Unidade, @Grupo, @Subgrupo, @Preço, @Fornecedor, @Nº_Cupom, @Período, @Loja, @Composição, @Observação, @Não_Exibir_no_Cardápio, @Entrega, @Balcão, @Garçom, @Nº_Caixa, @Baixa_de_Estoque, @Contador_Inteiros, @Local_Impressão, @Cobrar_Serviço, @Hora, @Data_Caixa, @Nº_Terminal, @Tela_Venda, @Produto_Composto, @Código_Cliente, @Promotor, @Créditos, @Imposto, @Tributo, @COO, @Preço_Compra, @Pesável, @Dividido_por, @Pontos, @Vários_Cartões, @Cortesia, @Dinheiro, @Cheque, @Cartão, @Ticket, @Contra_Vale, @Pendura, @Data_Operação, @Data_Hora_Venda, @Loja_Cliente, @Operador_Venda, @CPF_CNPJ_Consumidor, @Serie_Fiscal, @Nº_do_ECF, @Data_Venda, @Nº_NFD, @Código_FLDE, @Cupom_Dividido, @Nº_Cupom_Anterior, @Nº_NF, @Serie_NF, @Subserie_NF, @Data_Movimento, @Um_Terço, @Exportado_Live, @Código_Adicional, @Impresso, @CST_PIS, @PIS_Tipo_Calculo, @PIS_valor, @PIS, @TIPO_ITEM, @CST_COFINS, @COFINS_Tipo_Calculo, @COFINS_valor, @COFINS, @PER_REDUCAO_BC_ICMS, @Setor, @GuidNfe, @Código_Fornecedor, @ProdutoHappyHour, @NFCe, @GuidVenda, @ValorPIS, @ValorCOFINS, @BaseCalculoPIS, @BaseCalculoCOFINS, @ValorICMS, @BaseCalculoICMS, @ValorUnitario, @ValorLiquido, @CSOSN, @CST, @CFOP, @Acrescimo, @Desconto, @OfertaFidelidadeWeb, @CodigoAgenteTuristico, @SAT)
 GO
 CREATE PROCEDURE [Recebimento_Limpeza]
-@NumeroMesa decimal(18,4) = NULL,
-@CartaoPortariaDelete bit = NULL
+@Mesa int = NULL,
+@CartaoPortariaDelete bit = NULL,
+@Nº_Cupom int = NULL
 AS
-SELECT * FROM [Recebimentos]
+-- once a table's bill (coupon @Nº_Cupom) is paid, its items, special sales and closed bill leave the table; a door card
+-- (@CartaoPortariaDelete) is also freed for the next customer
+DELETE FROM [Movimentação] WHERE [MESA] = @Mesa AND [Nº Cupom Entrega] IS NULL AND [Nº Cupom Balcão] IS NULL
+DELETE FROM [Vendas Especiais] WHERE [Mesa] = @Mesa
+DELETE FROM [Mesas Agrupadas] WHERE [Mesa Agrupada] = CONVERT(varchar(100), @Mesa)
+DELETE FROM [Contas Fechadas] WHERE [Mesa] = @Mesa AND (@Nº_Cupom IS NULL OR [Nº Cupom] = @Nº_Cupom)
+IF @CartaoPortariaDelete = 1
+    DELETE FROM [Cartoes Gerados] WHERE [Cartão] = @Mesa
 GO
 CREATE PROCEDURE [Recebimento_Procura_Controle]
 @Loja int = NULL,
-@Caixa int = NULL,
-@Caixa2 decimal(18,4) = NULL,
-@Fechamento varchar(255) = NULL,
-@Tipo_Pagamento varchar(255) = NULL,
-@p6 bit = NULL
+@Data_Caixa datetime = NULL,
+@Nº_Caixa int = NULL,
+@Nº_Fechamento int = NULL,
+@Tipo_Pagamento varchar(100) = NULL,
+@Ultimo bit = NULL
 AS
-SELECT * FROM [Recebimentos] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the control number of a till closing's receipt of one payment form: the latest one (@Ultimo) or the first
+SELECT TOP 1 [N Controle] FROM [Recebimentos]
+WHERE [Loja] = @Loja AND CONVERT(date, [Data Caixa]) = CONVERT(date, @Data_Caixa) AND [Nº Caixa] = @Nº_Caixa
+  AND [Nº Fechamento] = @Nº_Fechamento AND [Tipo Pagamento] = @Tipo_Pagamento
+ORDER BY CASE WHEN @Ultimo = 1 THEN -[N Controle] ELSE [N Controle] END
 GO
 CREATE PROCEDURE [Recebimento_Verifica_Conta_Fechada]
-@mEsa decimal(18,4) = NULL
+@Mesa int = NULL
 AS
-SELECT * FROM [Recebimentos]
+-- the closed bill of a table, if it has one (its coupon and the people it was split for)
+SELECT [Mesa], [Nº Cupom], [Nº Pessoas], [Data/Hora Fechamento], [Operador] FROM [Contas Fechadas] WHERE [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Regiao_Cadastro_Inserir]
 @NomeRegiao varchar(100) = NULL,
