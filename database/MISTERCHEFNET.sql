@@ -5912,7 +5912,8 @@ CREATE TABLE [Relacionamento Financeiro] (
 [Controle Conta Financeira] int NULL,
 [Controle Conta a Pagar] int NULL,
 [Codigo Conta Financeira] int NULL,
-[Loja] int NULL
+[Loja] int NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Retorno TEF] (
@@ -14616,19 +14617,35 @@ CREATE PROCEDURE [Relacionamento_Financeiro_Insert]
 @Controle_Conta_Financeira int = NULL,
 @Controle_Conta_a_Pagar int = NULL,
 @Loja int = NULL,
-@GUID varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-INSERT INTO [Relacionamento Financeiro] ([Codigo Conta Financeira], [Controle Conta Financeira], [Controle Conta a Pagar], [Loja]) VALUES (@Codigo_Conta_Financeira, @Controle_Conta_Financeira, @Controle_Conta_a_Pagar, @Loja)
+INSERT INTO [Relacionamento Financeiro] ([Codigo Conta Financeira], [Controle Conta Financeira], [Controle Conta a Pagar], [Loja], [GUID])
+VALUES (@Codigo_Conta_Financeira, @Controle_Conta_Financeira, @Controle_Conta_a_Pagar, @Loja, @GUID)
 GO
 CREATE PROCEDURE [Restaura_Cupom_Seleciona_Produto]
 AS
 SELECT * FROM [Produto]
 GO
 CREATE PROCEDURE [RetornaTextoDeOlhoNoImposto]
-@coo varchar(255) = NULL,
-@serieEcf varchar(255) = NULL
+@coo int = NULL,
+@serieEcf varchar(100) = NULL,
+@TextoCompleto bit = 1,
+@UF varchar(2) = NULL
 AS
-SELECT * FROM [OlhoNoImposto]
+-- the approximate taxes of a receipt's items (their products' NCM rates of the IBPT table), as the text the receipt's
+-- footer prints (@TextoCompleto) or only the value, and the total
+-- unused: @UF (the IBPT table kept here has the national and imported rates only, none per state)
+DECLARE @Total decimal(18,4), @Vendido decimal(18,4)
+SELECT @Total = ISNULL(SUM(M.[Quantidade] * M.[Preço] * CONVERT(decimal(18,4), ISNULL(NULLIF(I.[AliqNac], ''), '0')) / 100), 0),
+       @Vendido = ISNULL(SUM(M.[Quantidade] * M.[Preço]), 0)
+FROM [Movimentação] M
+LEFT JOIN [Estoque] E ON E.[Código Produto] = M.[Código Produto] AND E.[Loja] = M.[loja]
+LEFT JOIN [OlhoNoImposto] I ON I.[Codigo] = E.[COD_NCM]
+WHERE M.[COO] = @coo AND (ISNULL(@serieEcf, '') = '' OR M.[Serie Fiscal] = @serieEcf) AND ISNULL(M.[ItemCancelado], 0) = 0
+SELECT CASE WHEN @TextoCompleto = 1
+            THEN 'Val Aprox Tributos R$ ' + CONVERT(varchar(20), CONVERT(decimal(18,2), @Total)) + ' (' + CONVERT(varchar(20), CONVERT(decimal(18,2), CASE WHEN @Vendido > 0 THEN 100 * @Total / @Vendido ELSE 0 END)) + '%) Fonte: IBPT'
+            ELSE CONVERT(varchar(20), CONVERT(decimal(18,2), @Total)) END AS [Texto],
+       CONVERT(decimal(18,2), @Total) AS [TotalTributos]
 GO
 CREATE PROCEDURE [RetornoTEF_Delete]
 AS
@@ -14671,11 +14688,15 @@ AS
 SELECT * FROM [pedido]
 GO
 CREATE PROCEDURE [Seleciona_Infos_Produto_Vendido]
-@Mesa decimal(18,4) = NULL,
-@Código int = NULL,
-@p3 decimal(18,4) = NULL
+@Mesa int = NULL,
+@Contador_Inteiros int = NULL,
+@Encerrado int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
+-- an item of a table by its counter; @Encerrado: 1 the closed items, 0 the open ones, any other value both
+SELECT * FROM [Movimentação]
+WHERE [MESA] = @Mesa AND [Contador Inteiros] = @Contador_Inteiros
+  AND (@Encerrado NOT IN (0, 1) OR ISNULL([Encerrado], 0) = @Encerrado)
+ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [Seleciona_Pedido_Entrega]
 @p1 decimal(18,4) = NULL,
