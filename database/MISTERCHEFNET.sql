@@ -6017,7 +6017,8 @@ CREATE TABLE [Status Balcao] (
 )
 GO
 CREATE TABLE [Status CE] (
-[Config Loja] int NULL
+[Config Loja] int NULL,
+[Data/Hora] datetime NULL DEFAULT GETDATE()
 )
 GO
 CREATE TABLE [Status Impressão] (
@@ -14699,20 +14700,29 @@ WHERE [MESA] = @Mesa AND [Contador Inteiros] = @Contador_Inteiros
 ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [Seleciona_Pedido_Entrega]
-@p1 decimal(18,4) = NULL,
-@p2 decimal(18,4) = NULL,
+@Mesa int = NULL,
+@Código_Cliente int = NULL,
 @Loja int = NULL,
-@TextoDigitado decimal(18,4) = NULL
+@Nº_Cupom_Entrega int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- a customer's delivery order (its coupon) on the delivery table, with when it left and its receipt
+SELECT TOP 1 [Horário Saída], [COO], [CodigoExterno], [Retirada Balcão], [Loja Destino Pedido], [Nº Cupom Entrega], [Código Cliente], [MESA]
+FROM [Movimentação]
+WHERE (@Mesa IS NULL OR [MESA] = @Mesa) AND [Código Cliente] = @Código_Cliente AND [loja] = @Loja AND [Nº Cupom Entrega] = @Nº_Cupom_Entrega
+ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [Select_Estoque_Cupom_Cancelado]
-@SerieEcf varchar(255) = NULL,
-@Coo decimal(18,4) = NULL,
+@SerieEcf varchar(100) = NULL,
+@Coo int = NULL,
 @Loja int = NULL,
 @cupomInteiro bit = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the items of a cancelled receipt whose stock goes back: all of them when the whole receipt was cancelled
+-- (@cupomInteiro), else only those cancelled one by one
+SELECT M.[Código Produto] AS [CodigoProduto], M.[Quantidade], M.[Nome Produto], M.[Contador Inteiros]
+FROM [Movimentação] M
+WHERE M.[COO] = @Coo AND M.[Serie Fiscal] = @SerieEcf AND M.[loja] = @Loja
+  AND (@cupomInteiro = 1 OR M.[ItemCancelado] = 1)
 GO
 CREATE PROCEDURE [Setores_Carrega_Grade]
 AS
@@ -14754,9 +14764,12 @@ AS
 UPDATE [Setores de Impressão RF] SET [Setor] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Código Setor] = @Codigo
 GO
 CREATE PROCEDURE [SetoresdeImpressaoRF_Seleciona]
-@valor varchar(255) = NULL
+@Setor varchar(100) = NULL
 AS
-SELECT * FROM [Setores de Impressão RF]
+-- the print sectors of the handheld terminals, all of them or the one named
+SELECT [Código Setor], [Setor], [Cobrar Serviço], [Operador], [Data Atualização] FROM [Setores de Impressão RF]
+WHERE ISNULL(@Setor, '') = '' OR [Setor] = @Setor OR CONVERT(varchar(20), [Código Setor]) = @Setor
+ORDER BY [Setor]
 GO
 CREATE PROCEDURE [Status_Balcao_Delete]
 @arz_Numero int = NULL,
@@ -14776,9 +14789,19 @@ AS
 INSERT INTO [Status CE] ([Config Loja]) VALUES (@Config_Loja)
 GO
 CREATE PROCEDURE [Status_CE_Select]
-@Config_Loja int = NULL
+@Config_Loja int = NULL,
+@TodasLojas bit = 0
 AS
-SELECT * FROM [Status CE]
+-- the last contact of the delivery central's capture with the store (@Config_Loja), or with every store (@TodasLojas),
+-- and the minutes since
+IF @TodasLojas = 1
+    SELECT L.[Código Loja] AS [Nº Loja], L.[Nome Loja], S.[Ultimo Contato], DATEDIFF(minute, S.[Ultimo Contato], GETDATE()) AS [Tempo]
+    FROM [Lojas] L
+    LEFT JOIN (SELECT [Config Loja], MAX([Data/Hora]) AS [Ultimo Contato] FROM [Status CE] GROUP BY [Config Loja]) S ON S.[Config Loja] = L.[Código Loja]
+    ORDER BY L.[Código Loja]
+ELSE
+    SELECT MAX([Data/Hora]) AS [Ultimo Contato], DATEDIFF(minute, MAX([Data/Hora]), GETDATE()) AS [Tempo]
+    FROM [Status CE] WHERE [Config Loja] = @Config_Loja
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Carrega_Grade]
 @CodigoDesconto decimal(18,4) = NULL
