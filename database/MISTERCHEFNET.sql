@@ -6199,7 +6199,7 @@ CREATE TABLE [TIPONF_CFOP] (
 [AliquotaCOFINSValor] decimal(18,4) NULL,
 [AliquotaPISPer] decimal(18,4) NULL,
 [AliquotaPISValor] decimal(18,4) NULL,
-[COD_CST] int NULL,
+[COD_CST] varchar(10) NULL,
 [CSOSN] bit NULL DEFAULT 0,
 [CST_COFINS] varchar(100) NULL,
 [CST_PIS] varchar(100) NULL,
@@ -6210,8 +6210,8 @@ CREATE TABLE [TIPONF_CFOP] (
 [MovimentaEstoque] bit NULL DEFAULT 0,
 [PrecoAUsar] decimal(18,4) NULL,
 [RealizaRecebimento] bit NULL DEFAULT 0,
-[TipoCalculoCOFINS] int NULL,
-[TipoCalculoPIS] int NULL,
+[TipoCalculoCOFINS] varchar(20) NULL,
+[TipoCalculoPIS] varchar(20) NULL,
 [TipoDoc] int NULL,
 [Tributado] bit NULL DEFAULT 0,
 [TributadoPISCOFINS] bit NULL DEFAULT 0
@@ -15032,36 +15032,42 @@ SELECT * FROM [TIPONF_CFOP] WHERE (@ID_TIPO_NOTA IS NULL OR [ID_TIPO_NOTA] = @ID
 GO
 CREATE PROCEDURE [TIPONF_CFOP_Update]
 @ID_TIPO_NOTA int = NULL,
-@p2 varchar(255) = NULL,
-@OPERADOR varchar(255) = NULL,
-@GetSelectedValue varchar(255) = NULL,
-@GetSelectedValue2 varchar(255) = NULL,
-@GetSelectedValue3 varchar(255) = NULL,
-@NaturezaOp varchar(255) = NULL,
-@COD_CST int = NULL,
-@TipoCSOSN bit = NULL,
+@DT_ATUALIZACAO datetime = NULL,
+@OPERADOR varchar(100) = NULL,
+@COD_CFOP_SERV varchar(100) = NULL,
+@COD_CFOP_TRIB varchar(100) = NULL,
+@COD_CFOP_SUBS varchar(100) = NULL,
+@NATUREZA_OPERACAO varchar(100) = NULL,
+@COD_CST varchar(10) = NULL,
+@CSOSN bit = NULL,
 @Tributado bit = NULL,
-@InfAdic varchar(255) = NULL,
-@Obj_MovimentarEstoqueChk bit = NULL,
-@Obj_RealizarRecebimentoChk bit = NULL,
-@Obj_CancelarContasAPagarChk bit = NULL,
-@Obj_EfetuarCreditoContaClienteChk bit = NULL,
-@TipoDocumento varchar(255) = NULL,
-@rBtnPrecoCusto varchar(255) = NULL,
-@InfAdicFisco varchar(255) = NULL,
-@GetSelectedValue4 varchar(255) = NULL,
+@infCpl varchar(100) = NULL,
+@MovimentaEstoque bit = NULL,
+@RealizaRecebimento bit = NULL,
+@CancelaContasAPagar bit = NULL,
+@EfetuaCreditoCliente bit = NULL,
+@TipoDoc int = NULL,
+@PrecoAUsar decimal(18,4) = NULL,
+@InfoAddFisco varchar(100) = NULL,
+@CodigoTipoNota int = NULL,
 @FinalidadeNFe decimal(18,4) = NULL,
 @TributadoPISCOFINS bit = NULL,
-@CST_PIS varchar(255) = NULL,
-@TipoCalculoPIS int = NULL,
+@CST_PIS varchar(100) = NULL,
+@TipoCalculoPIS varchar(20) = NULL,
 @AliquotaPISPer decimal(18,4) = NULL,
 @AliquotaPISValor decimal(18,4) = NULL,
-@CST_COFINS varchar(255) = NULL,
-@TipoCalculoCOFINS int = NULL,
+@CST_COFINS varchar(100) = NULL,
+@TipoCalculoCOFINS varchar(20) = NULL,
 @AliquotaCOFINSPer decimal(18,4) = NULL,
 @AliquotaCOFINSValor decimal(18,4) = NULL
 AS
-UPDATE [TIPONF_CFOP] SET [OPERADOR] = @OPERADOR, [Tributado] = @Tributado, [FinalidadeNFe] = @FinalidadeNFe, [TributadoPISCOFINS] = @TributadoPISCOFINS, [CST_PIS] = @CST_PIS, [TipoCalculoPIS] = @TipoCalculoPIS, [AliquotaPISPer] = @AliquotaPISPer, [AliquotaPISValor] = @AliquotaPISValor, [CST_COFINS] = @CST_COFINS, [TipoCalculoCOFINS] = @TipoCalculoCOFINS, [AliquotaCOFINSPer] = @AliquotaCOFINSPer, [AliquotaCOFINSValor] = @AliquotaCOFINSValor WHERE [ID_TIPO_NOTA] = @ID_TIPO_NOTA AND [COD_CST] = @COD_CST
+-- the note type's CFOP and tax settings; the screen saves a new note type under the next number, so it is inserted when missing
+IF EXISTS (SELECT 1 FROM [TIPONF_CFOP] WHERE [ID_TIPO_NOTA] = @ID_TIPO_NOTA)
+    UPDATE [TIPONF_CFOP] SET [DT_ATUALIZACAO] = @DT_ATUALIZACAO, [OPERADOR] = @OPERADOR, [COD_CFOP_SERV] = @COD_CFOP_SERV, [COD_CFOP_TRIB] = @COD_CFOP_TRIB, [COD_CFOP_SUBS] = @COD_CFOP_SUBS, [NATUREZA_OPERACAO] = @NATUREZA_OPERACAO, [COD_CST] = @COD_CST, [CSOSN] = @CSOSN, [Tributado] = @Tributado, [infCpl] = @infCpl, [MovimentaEstoque] = @MovimentaEstoque, [RealizaRecebimento] = @RealizaRecebimento, [CancelaContasAPagar] = @CancelaContasAPagar, [EfetuaCreditoCliente] = @EfetuaCreditoCliente, [TipoDoc] = @TipoDoc, [PrecoAUsar] = @PrecoAUsar, [InfoAddFisco] = @InfoAddFisco, [CodigoTipoNota] = @CodigoTipoNota, [FinalidadeNFe] = @FinalidadeNFe, [TributadoPISCOFINS] = @TributadoPISCOFINS, [CST_PIS] = @CST_PIS, [TipoCalculoPIS] = @TipoCalculoPIS, [AliquotaPISPer] = @AliquotaPISPer, [AliquotaPISValor] = @AliquotaPISValor, [CST_COFINS] = @CST_COFINS, [TipoCalculoCOFINS] = @TipoCalculoCOFINS, [AliquotaCOFINSPer] = @AliquotaCOFINSPer, [AliquotaCOFINSValor] = @AliquotaCOFINSValor
+    WHERE [ID_TIPO_NOTA] = @ID_TIPO_NOTA
+ELSE
+    INSERT INTO [TIPONF_CFOP] ([ID_TIPO_NOTA], [DT_ATUALIZACAO], [OPERADOR], [COD_CFOP_SERV], [COD_CFOP_TRIB], [COD_CFOP_SUBS], [NATUREZA_OPERACAO], [COD_CST], [CSOSN], [Tributado], [infCpl], [MovimentaEstoque], [RealizaRecebimento], [CancelaContasAPagar], [EfetuaCreditoCliente], [TipoDoc], [PrecoAUsar], [InfoAddFisco], [CodigoTipoNota], [FinalidadeNFe], [TributadoPISCOFINS], [CST_PIS], [TipoCalculoPIS], [AliquotaPISPer], [AliquotaPISValor], [CST_COFINS], [TipoCalculoCOFINS], [AliquotaCOFINSPer], [AliquotaCOFINSValor])
+    VALUES (@ID_TIPO_NOTA, @DT_ATUALIZACAO, @OPERADOR, @COD_CFOP_SERV, @COD_CFOP_TRIB, @COD_CFOP_SUBS, @NATUREZA_OPERACAO, @COD_CST, @CSOSN, @Tributado, @infCpl, @MovimentaEstoque, @RealizaRecebimento, @CancelaContasAPagar, @EfetuaCreditoCliente, @TipoDoc, @PrecoAUsar, @InfoAddFisco, @CodigoTipoNota, @FinalidadeNFe, @TributadoPISCOFINS, @CST_PIS, @TipoCalculoPIS, @AliquotaPISPer, @AliquotaPISValor, @CST_COFINS, @TipoCalculoCOFINS, @AliquotaCOFINSPer, @AliquotaCOFINSValor)
 GO
 CREATE PROCEDURE [TOTALIZADOR_ICMS_Verificar]
 @CodigoProduto decimal(18,4) = NULL,
