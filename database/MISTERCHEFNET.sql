@@ -6134,7 +6134,10 @@ CREATE TABLE [terminal server] (
 GO
 CREATE TABLE [Ticket 1a1 ECF] (
 [Nº Ticket] decimal(18,4) NULL,
-[Nº Terminal] int NULL
+[Nº Terminal] int NULL,
+[Nome Produto] varchar(100) NULL,
+[Observação] varchar(255) NULL,
+[Impresso] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Tickets] (
@@ -14850,7 +14853,6 @@ AS
 INSERT INTO [Table Live] ([Numero Cupom], [Nome Computador], [Cancelado], [Day Caixa], [Numero Caixa], [Numero Loja], [Cupom Reenvio], [Cx Unifixado], [guid Venda Gravar]) VALUES (@Numero_Cupom, @Nome_Computador, @Cancelado, @Day_Caixa, @Numero_Caixa, @Numero_Loja, @Cupom_Reenvio, @Cx_Unifixado, @guid_Venda_Gravar)
 GO
 CREATE PROCEDURE [Table_Live_Select]
-@Function varchar(255) = NULL
 AS
 SELECT [Numero Cupom] AS [Nº Cupom], [Nome Computador], [Cancelado], [Day Caixa] AS [Data Caixa], [Numero Caixa] AS [Nº Caixa], [Numero Loja] AS [Nº Loja], [Cupom Reenvio] AS [Reenvio] FROM [Table Live]
 GO
@@ -14900,12 +14902,12 @@ UPDATE [Terminal IP] SET [IP] = @Nome, [Data Atualização] = @Data_Atualizaçã
 GO
 CREATE PROCEDURE [Ticket_1a1_ECF_Insert]
 @Nº_Ticket decimal(18,4) = NULL,
-@NomeProduto varchar(255) = NULL,
-@Query varchar(255) = NULL,
-@booleano bit = NULL,
+@Nome_Produto varchar(100) = NULL,
+@Observação varchar(255) = NULL,
+@Impresso bit = NULL,
 @Nº_Terminal int = NULL
 AS
-INSERT INTO [Ticket 1a1 ECF] ([Nº Ticket], [Nº Terminal]) VALUES (@Nº_Ticket, @Nº_Terminal)
+INSERT INTO [Ticket 1a1 ECF] ([Nº Ticket], [Nome Produto], [Observação], [Impresso], [Nº Terminal]) VALUES (@Nº_Ticket, @Nome_Produto, @Observação, @Impresso, @Nº_Terminal)
 GO
 CREATE PROCEDURE [Ticket_1a1_ECF_Limpa]
 @Nº_Terminal int = NULL
@@ -15070,10 +15072,18 @@ ELSE
     VALUES (@ID_TIPO_NOTA, @DT_ATUALIZACAO, @OPERADOR, @COD_CFOP_SERV, @COD_CFOP_TRIB, @COD_CFOP_SUBS, @NATUREZA_OPERACAO, @COD_CST, @CSOSN, @Tributado, @infCpl, @MovimentaEstoque, @RealizaRecebimento, @CancelaContasAPagar, @EfetuaCreditoCliente, @TipoDoc, @PrecoAUsar, @InfoAddFisco, @CodigoTipoNota, @FinalidadeNFe, @TributadoPISCOFINS, @CST_PIS, @TipoCalculoPIS, @AliquotaPISPer, @AliquotaPISValor, @CST_COFINS, @TipoCalculoCOFINS, @AliquotaCOFINSPer, @AliquotaCOFINSValor)
 GO
 CREATE PROCEDURE [TOTALIZADOR_ICMS_Verificar]
-@CodigoProduto decimal(18,4) = NULL,
+@CodigoProduto float = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Totalizador Local] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the fiscal printer's totalizer for the product's tax: the rate loaded in the printer ([ECF Aliquotas]) equal to the
+-- product's own (ICMS, or ISS for services); products under substitution, exempt or not taxed need none (0);
+-- NULL when the printer lacks the rate or the product is unknown
+SELECT CASE WHEN E.[Tributo] IN ('F', 'I', 'N') THEN 0
+            ELSE (SELECT TOP 1 A.[VALOR] FROM [ECF Aliquotas] A
+                  WHERE A.[VALOR] = E.[Imposto] AND ((E.[Tributo] = 'S' AND A.[TIPO] = 1) OR (ISNULL(E.[Tributo], 'T') <> 'S' AND ISNULL(A.[TIPO], 0) = 0))) END AS [totalizador],
+       E.[Tributo], E.[Imposto]
+FROM (SELECT 1 AS [um]) U
+LEFT JOIN [Estoque] E ON E.[Código Produto] = @CodigoProduto AND E.[Loja] = @Loja
 GO
 CREATE PROCEDURE [Transferencia_Mesa_ECF_Insert]
 @Origem decimal(18,4) = NULL,
