@@ -15005,22 +15005,34 @@ AS
 SELECT [NomeTime], [Operador], [DataAtualizacao] FROM [TimesFutebol] WHERE [Código Loja] = @Loja AND (ISNULL(@Filtro, '') = '' OR [NomeTime] LIKE '%' + @Filtro + '%') ORDER BY [NomeTime]
 GO
 CREATE PROCEDURE [TimesFutebol_FiltraGrade]
-@p1 varchar(255) = NULL,
-@p2 varchar(255) = NULL,
-@p3 varchar(255) = NULL
+@TipoPesquisa int = NULL,
+@Texto varchar(100) = NULL,
+@Loja int = NULL
 AS
+-- the store's football teams: by part of the name (0, the screen's "Nome Time") or by the exact name (1, the duplicate check)
 SELECT * FROM [TimesFutebol]
+WHERE [CodigoLoja] = @Loja
+  AND ((@TipoPesquisa = 1 AND [NomeTime] = @Texto) OR (ISNULL(@TipoPesquisa, 0) <> 1 AND [NomeTime] LIKE '%' + ISNULL(@Texto, '') + '%'))
+ORDER BY [NomeTime]
 GO
 CREATE PROCEDURE [TimesFutebol_InsertInicial]
-@p1 varchar(255) = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [TimesFutebol]
+-- the store's first list of teams, when it has none yet
+IF NOT EXISTS (SELECT 1 FROM [TimesFutebol] WHERE [CodigoLoja] = @Loja)
+    INSERT INTO [TimesFutebol] ([NomeTime], [CodigoLoja], [Código Loja], [DataAtualizacao], [Operador], [Versao])
+    SELECT T.[NomeTime], @Loja, @Loja, GETDATE(), 'USUARIO MASTER', 1
+    FROM (SELECT 'ATLETICO MINEIRO' AS [NomeTime] UNION ALL SELECT 'ATHLETICO PARANAENSE' UNION ALL SELECT 'BAHIA' UNION ALL SELECT 'BOTAFOGO'
+          UNION ALL SELECT 'CORINTHIANS' UNION ALL SELECT 'CORITIBA' UNION ALL SELECT 'CRUZEIRO' UNION ALL SELECT 'FLAMENGO'
+          UNION ALL SELECT 'FLUMINENSE' UNION ALL SELECT 'GOIAS' UNION ALL SELECT 'GREMIO' UNION ALL SELECT 'INTERNACIONAL'
+          UNION ALL SELECT 'PALMEIRAS' UNION ALL SELECT 'SANTOS' UNION ALL SELECT 'SAO PAULO' UNION ALL SELECT 'SPORT'
+          UNION ALL SELECT 'VASCO DA GAMA' UNION ALL SELECT 'VITORIA') T
 GO
 CREATE PROCEDURE [TimesFutebol_Selecionar]
-@p1 varchar(255) = NULL,
-@p2 varchar(255) = NULL
+@NomeTime varchar(100) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [TimesFutebol]
+SELECT * FROM [TimesFutebol] WHERE [NomeTime] = @NomeTime AND [CodigoLoja] = @Loja
 GO
 CREATE PROCEDURE [TipoMidia_Insert_Registro_PedidoOnline]
 @TipoMidia int = NULL
