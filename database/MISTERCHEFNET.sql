@@ -6286,7 +6286,10 @@ CREATE TABLE [Transferencia Estoques] (
 [Estoque] decimal(18,4) NULL,
 [E] varchar(100) NULL,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Composto] bit NULL,
+[Motivo Desperdicio] varchar(255) NULL,
+[Operador Desperdicio] varchar(100) NULL
 )
 GO
 CREATE TABLE [Transferencia Mesa] (
@@ -6295,7 +6298,17 @@ CREATE TABLE [Transferencia Mesa] (
 [Nome Produto] varchar(100) NULL,
 [Código Produto] float NULL,
 [Loja] int NULL,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Mesa Origem] varchar(100) NULL,
+[Mesa Destino] varchar(100) NULL,
+[Data/Hora] datetime NULL,
+[Período] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Gravar em Moviment] bit NULL,
+[Nº Caixa] int NULL,
+[Numero Sequencia] int NULL,
+[Impresso] bit NULL,
+[GuidVenda] varchar(50) NULL
 )
 GO
 CREATE TABLE [Transferencia Mesa ECF] (
@@ -6306,7 +6319,11 @@ CREATE TABLE [Transferencia Mesa ECF] (
 [Quantidade] decimal(18,4) NULL,
 [Preço] decimal(18,4) NULL,
 [Loja] int NULL,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Data/Hora] datetime NULL,
+[Período] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Numero Sequencia] int NULL
 )
 GO
 CREATE TABLE [TSNCESP0] (
@@ -15098,20 +15115,21 @@ FROM (SELECT 1 AS [um]) U
 LEFT JOIN [Estoque] E ON E.[Código Produto] = @CodigoProduto AND E.[Loja] = @Loja
 GO
 CREATE PROCEDURE [Transferencia_Mesa_ECF_Insert]
-@Origem decimal(18,4) = NULL,
-@Destino decimal(18,4) = NULL,
-@Codigo decimal(18,4) = NULL,
+@Origem int = NULL,
+@Destino int = NULL,
+@Codigo float = NULL,
 @Quantidade decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @Hora datetime = NULL,
-@Periodo decimal(18,4) = NULL,
-@Operador varchar(255) = NULL,
+@Periodo varchar(100) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL,
+@Data_Caixa datetime = NULL,
 @Nº_Caixa int = NULL,
-@Caixa decimal(18,4) = NULL,
-@Sequencia decimal(18,4) = NULL
+@Sequencia int = NULL
 AS
-INSERT INTO [Transferencia Mesa ECF] ([Quantidade], [Preço], [Loja], [Nº Caixa]) VALUES (@Quantidade, @Preço, @Loja, @Nº_Caixa)
+INSERT INTO [Transferencia Mesa ECF] ([Mesa Origem], [Mesa Destino], [Código Produto], [Quantidade], [Preço], [Data/Hora], [Período], [Operador], [Loja], [Data Caixa], [Nº Caixa], [Numero Sequencia])
+VALUES (@Origem, @Destino, @Codigo, @Quantidade, @Preço, @Hora, @Periodo, @Operador, @Loja, @Data_Caixa, @Nº_Caixa, @Sequencia)
 GO
 CREATE PROCEDURE [Muda_Situacao_Mesa]
 @Situacao_1 varchar(50) = NULL,
@@ -15135,53 +15153,59 @@ CREATE PROCEDURE [Transfere_Mesa]
 @UF varchar(2) = NULL,
 @ComTempECF bit = NULL
 AS
-UPDATE [Movimentação] SET [Mesa] = @Destino, [Mesa Original] = @Destino WHERE [Mesa] = @Origem
+-- the table's items move to the destination table; where the fiscal printer's receipt follows the items (states SC and AL,
+-- or an open receipt, @ComTempECF) each item keeps the table its receipt was opened on
+UPDATE [Movimentação] SET [Mesa Antes Tranferencia] = [MESA], [MESA] = @Destino,
+  [Mesa Original] = CASE WHEN @UF IN ('SC', 'AL') OR @ComTempECF = 1 THEN ISNULL([Mesa Original], CONVERT(varchar(100), @Origem)) ELSE CONVERT(varchar(100), @Destino) END
+WHERE [MESA] = @Origem
 GO
 CREATE PROCEDURE [Transferencia_Mesa_Local_Insert]
-@Origem decimal(18,4) = NULL,
-@Destino decimal(18,4) = NULL,
-@Codigo decimal(18,4) = NULL,
+@Origem int = NULL,
+@Destino int = NULL,
+@Codigo float = NULL,
 @Quantidade decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @Hora datetime = NULL,
-@Periodo decimal(18,4) = NULL,
-@Operador varchar(255) = NULL,
+@Periodo varchar(100) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL,
 @Gravar_em_Moviment bit = NULL,
-@Caixa datetime = NULL,
-@Caixa2 decimal(18,4) = NULL,
-@Sequencia decimal(18,4) = NULL,
-@Nome_Produto varchar(255) = NULL,
-@arzImpresso bit = NULL,
-@guidVendaGravar varchar(255) = NULL
+@Data_Caixa datetime = NULL,
+@Nº_Caixa int = NULL,
+@Sequencia int = NULL,
+@Nome_Produto varchar(100) = NULL,
+@Impresso bit = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [Transferencia Mesa] ([Quantidade], [Preço], [Nome Produto], [Código Produto], [Loja], [Data Caixa]) VALUES (@Quantidade, @Preço, @Nome_Produto, @Codigo, @Loja, @Caixa)
+INSERT INTO [Transferencia Mesa] ([Mesa Origem], [Mesa Destino], [Código Produto], [Quantidade], [Preço], [Data/Hora], [Período], [Operador], [Loja], [Gravar em Moviment], [Data Caixa], [Nº Caixa], [Numero Sequencia], [Nome Produto], [Impresso], [GuidVenda])
+VALUES (@Origem, @Destino, @Codigo, @Quantidade, @Preço, @Hora, @Periodo, @Operador, @Loja, @Gravar_em_Moviment, @Data_Caixa, @Nº_Caixa, @Sequencia, @Nome_Produto, @Impresso, @GuidVenda)
 GO
 CREATE PROCEDURE [TransferenciaEstoques_Insert]
 @Código_Produto float = NULL,
 @Quantidade decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @Valor decimal(18,4) = NULL,
-@Operador varchar(255) = NULL,
-@arzData datetime = NULL,
+@Operador varchar(100) = NULL,
+@Data datetime = NULL,
 @Loja int = NULL,
 @Código_Transferencia int = NULL,
 @Código_Estoque_Origem decimal(18,4) = NULL,
 @Código_Estoque_Destino decimal(18,4) = NULL,
-@Perdas varchar(255) = NULL,
+@Perdas varchar(100) = NULL,
 @Transferência bit = NULL,
 @Composto bit = NULL,
 @Almoxarifado bit = NULL,
 @Processamento bit = NULL,
-@Loja_Destino varchar(255) = NULL,
+@Loja_Destino varchar(100) = NULL,
 @Transferência_Loja int = NULL,
-@arzMotivo varchar(255) = NULL,
+@Motivo varchar(255) = NULL,
 @Almoxarifado_Composto bit = NULL,
 @Parte_Composto bit = NULL,
-@MotivoDesperdicio varchar(255) = NULL,
-@OperadorDesperdicio varchar(255) = NULL
+@Motivo_Desperdicio varchar(255) = NULL,
+@Operador_Desperdicio varchar(100) = NULL
 AS
-INSERT INTO [Transferencia Estoques] ([Código Produto], [Quantidade], [Preço], [Valor], [Operador], [Loja], [Código Transferencia], [Código Estoque Origem], [Código Estoque Destino], [Perdas], [Transferência], [Almoxarifado], [Processamento], [Loja Destino], [Transferência Loja], [Almoxarifado Composto], [Parte Composto]) VALUES (@Código_Produto, @Quantidade, @Preço, @Valor, @Operador, @Loja, @Código_Transferencia, @Código_Estoque_Origem, @Código_Estoque_Destino, @Perdas, @Transferência, @Almoxarifado, @Processamento, @Loja_Destino, @Transferência_Loja, @Almoxarifado_Composto, @Parte_Composto)
+INSERT INTO [Transferencia Estoques] ([Código Produto], [Quantidade], [Preço], [Valor], [Operador], [Data], [Loja], [Código Transferencia], [Código Estoque Origem], [Código Estoque Destino], [Perdas], [Transferência], [Composto], [Almoxarifado], [Processamento], [Loja Destino], [Transferência Loja], [Motivo], [Almoxarifado Composto], [Parte Composto], [Motivo Desperdicio], [Operador Desperdicio])
+VALUES (@Código_Produto, @Quantidade, @Preço, @Valor, @Operador, @Data, @Loja, @Código_Transferencia, @Código_Estoque_Origem, @Código_Estoque_Destino, @Perdas, @Transferência, @Composto, @Almoxarifado, @Processamento, @Loja_Destino, @Transferência_Loja, @Motivo, @Almoxarifado_Composto, @Parte_Composto, @Motivo_Desperdicio, @Operador_Desperdicio)
 GO
 CREATE PROCEDURE [Unidades_Carrega]
 @Codigo varchar(20) = '0',
