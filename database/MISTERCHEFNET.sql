@@ -4399,6 +4399,7 @@ CREATE TABLE [Movimentação] (
 [CodigoExterno] varchar(100) NULL,
 [PagoOnline] decimal(18,4) NULL,
 [IdFracao] int NULL,
+[CodigoAgenteTuristico] int NULL,
 CONSTRAINT [PK_Movimentação] PRIMARY KEY ([Contador Unico])
 )
 GO
@@ -15284,15 +15285,16 @@ AS
 DELETE FROM [Movimentação] WHERE [MESA] = @arzMesa AND [Contador Inteiros] = @Contador
 GO
 CREATE PROCEDURE [Vendas_Especiais_Insert]
-@arzMesa decimal(18,4) = NULL,
+@Mesa int = NULL,
 @Código_Produto float = NULL,
 @Quantidade decimal(18,4) = NULL,
-@arzCount decimal(18,4) = NULL,
-@Terminal decimal(18,4) = NULL,
+@Contador_Inteiros int = NULL,
+@Terminal int = NULL,
 @Encerrado bit = NULL,
-@CupomNumero decimal(18,4) = NULL
+@Cupom varchar(100) = NULL
 AS
-INSERT INTO [Vendas Especiais] ([Código Produto], [Encerrado]) VALUES (@Código_Produto, @Encerrado)
+INSERT INTO [Vendas Especiais] ([Mesa], [Código Produto], [Quantidade], [Contador Inteiros], [Terminal], [Encerrado], [Cupom Balcão])
+VALUES (@Mesa, @Código_Produto, @Quantidade, @Contador_Inteiros, @Terminal, @Encerrado, @Cupom)
 GO
 CREATE PROCEDURE [Vendas_Geral_Adiciona_Observacao]
 @MESA int = NULL,
@@ -15383,7 +15385,7 @@ CREATE PROCEDURE [Vendas_Geral_Inserir_Produto]
 @CodigoAgenteTuristico int = NULL,
 @ImprimirItem bit = NULL
 AS
-INSERT INTO [Movimentação] ([MESA], [Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Comanda], [Situação], [Local Impressão], [Observação], [Período], [Hora], [Observação Entrega], [telefone], [nomeCliente], [Forma Pagamento], [Operador], [Terminal], [1/3], [Composição], [Contador Inteiros], [Cobrar Serviço], [Cobrar Consumação], [Imposto], [Pontos], [Tributo], [Setor], [Promotor], [Créditos], [Taxa Entrega], [Impresso Fiscal], [Serie Fiscal], [Código Cliente], [Controle], [Troco], [Valor Desconto], [Retirada Balcão], [Horario Previsto], [Baixa de Estoque], [Tablita], [Mesa Original], [Numero Sequencia], [Gerado], [Loja Cliente], [ECF], [Impresso Pendente], [Data Movimento ECF], [Mesa Antes Tranferencia], [Capturado], [Preço Original], [Quantidade Original], [Adicional], [Código Adicional], [AdicionalMinimol], [cpfSocioTorcedor], [descontoSocioTorcedor], [eIngresso], [CPFCNPJ], [numPedido], [Encerrado], [Nome Balcão Pendente], [StatusPedido], [GuidNfe], [GuidAdicional], [Cod_ProdutoHappyHour], [Formulario], [guidVenda], [AcrescimoFracionado], [SubTotalItem], [TaxaServicoItem], [IdFracao], [PrecoPromocional], [CpfNoCupomFiscal], [CodigoIntegracao], [CodigoExterno], [PagoOnline], [ImprimirItem]) VALUES (@Mesa_1, @Garçom_2, @Código_Produto_3, @Nome_Produto_4, @Quantidade_5, @Preço_6, @Comanda_7, @Situação_8, @Local_Impressão_9, @Observação_10, @Período_11, @Hora_12, @Observação_Entrega_13, @Telefone_14, @Nome_Cliente_15, @Forma_Pagamento_16, @Operador_17, @Terminal_18, @1_3_19, @Composição_20, @Contador_Inteiros_21, @Cobrar_Serviço_22, @Cobrar_Consumação_23, @Imposto_24, @Pontos_25, @Tributo_26, @Setor_27, @Promotor_28, @Créditos_29, @Taxa_Entrega_30, @Impresso_Fiscal_31, @Serie_Fiscal_32, @Código_Cliente_33, @Controle_34, @Troco_35, @Valor_Desconto_36, @Retirada_Balcão_37, @Horario_Previsto_38, @Baixa_de_Estoque_39, @Tablita_40, @MesaOriginal_41, @Numero_Sequencia_42, @Gerado, @Loja_Cliente_44, @ECF_45, @Impresso_Pendente_46, @Data_Movimento_ECF_47, @Mesa_Antes_Tranferencia_48, @Capturado_49, @Preco_Original_50, @Quantidade_Original_51, @Adicional_52, @Código_Adicional_53, @AdicionalMinimol_54, @cpfSocioTorcedor_55, @descontoSocioTorcedor_56, @eIngresso_57, @cpfCnpj_58, @numPedido_62, @Encerrado_63, @nomeClientePendente_64, @StatusPedido_65, @GuidNfe_60, @GuidAdicional, @Cod_ProdutoHappyHour, @Formulario, @GuidVenda, @AcrescimoFracionado, @SubTotalItem, @TaxaServicoItem, @IdFracao, @PrecoPromocional, @CpfNoCupomFiscal, @CodigoIntegracao, @CodigoExterno, @PagoOnline, @ImprimirItem)
+INSERT INTO [Movimentação] ([MESA], [Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Comanda], [Situação], [Local Impressão], [Observação], [Período], [Hora], [Observação Entrega], [telefone], [nomeCliente], [Forma Pagamento], [Operador], [Terminal], [1/3], [Composição], [Contador Inteiros], [Cobrar Serviço], [Cobrar Consumação], [Imposto], [Pontos], [Tributo], [Setor], [Promotor], [Créditos], [Taxa Entrega], [Impresso Fiscal], [Serie Fiscal], [Código Cliente], [Controle], [Troco], [Valor Desconto], [Retirada Balcão], [Horario Previsto], [Baixa de Estoque], [Tablita], [Mesa Original], [Numero Sequencia], [Gerado], [Loja Cliente], [ECF], [Impresso Pendente], [Data Movimento ECF], [Mesa Antes Tranferencia], [Capturado], [Preço Original], [Quantidade Original], [Adicional], [Código Adicional], [AdicionalMinimol], [cpfSocioTorcedor], [descontoSocioTorcedor], [eIngresso], [CPFCNPJ], [numPedido], [Encerrado], [Nome Balcão Pendente], [StatusPedido], [GuidNfe], [GuidAdicional], [Cod_ProdutoHappyHour], [Formulario], [guidVenda], [AcrescimoFracionado], [SubTotalItem], [TaxaServicoItem], [IdFracao], [PrecoPromocional], [CpfNoCupomFiscal], [CodigoIntegracao], [CodigoExterno], [PagoOnline], [ImprimirItem], [Nome Cliente], [OfertaFidelidadeWeb], [Abateu Ponto], [CodigoAgenteTuristico]) VALUES (@Mesa_1, @Garçom_2, @Código_Produto_3, @Nome_Produto_4, @Quantidade_5, @Preço_6, @Comanda_7, @Situação_8, @Local_Impressão_9, @Observação_10, @Período_11, @Hora_12, @Observação_Entrega_13, @Telefone_14, @Nome_Cliente_15, @Forma_Pagamento_16, @Operador_17, @Terminal_18, @1_3_19, @Composição_20, @Contador_Inteiros_21, @Cobrar_Serviço_22, @Cobrar_Consumação_23, @Imposto_24, @Pontos_25, @Tributo_26, @Setor_27, @Promotor_28, @Créditos_29, @Taxa_Entrega_30, @Impresso_Fiscal_31, @Serie_Fiscal_32, @Código_Cliente_33, @Controle_34, @Troco_35, @Valor_Desconto_36, @Retirada_Balcão_37, @Horario_Previsto_38, @Baixa_de_Estoque_39, @Tablita_40, @MesaOriginal_41, @Numero_Sequencia_42, @Gerado, @Loja_Cliente_44, @ECF_45, @Impresso_Pendente_46, @Data_Movimento_ECF_47, @Mesa_Antes_Tranferencia_48, @Capturado_49, @Preco_Original_50, @Quantidade_Original_51, @Adicional_52, @Código_Adicional_53, @AdicionalMinimol_54, @cpfSocioTorcedor_55, @descontoSocioTorcedor_56, @eIngresso_57, @cpfCnpj_58, @numPedido_62, @Encerrado_63, @nomeClientePendente_64, @StatusPedido_65, @GuidNfe_60, @GuidAdicional, @Cod_ProdutoHappyHour, @Formulario, @GuidVenda, @AcrescimoFracionado, @SubTotalItem, @TaxaServicoItem, @IdFracao, @PrecoPromocional, @CpfNoCupomFiscal, @CodigoIntegracao, @CodigoExterno, @PagoOnline, @ImprimirItem, @nomeCliente_59, @OfertaFidelidadeWeb, @PontosFidelidade, @CodigoAgenteTuristico)
 SELECT SCOPE_IDENTITY() AS [ID]
 GO
 CREATE PROCEDURE [Vendas_Geral_Troca_Preco_Maior]
