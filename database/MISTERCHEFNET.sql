@@ -15389,40 +15389,47 @@ INSERT INTO [Movimentação] ([MESA], [Garçom], [Código Produto], [Nome Produt
 SELECT SCOPE_IDENTITY() AS [ID]
 GO
 CREATE PROCEDURE [Vendas_Geral_Troca_Preco_Maior]
-@LeLista decimal(18,4) = NULL,
-@LeLista2 decimal(18,4) = NULL,
-@PrecoUnitario decimal(18,4) = NULL
+@Mesa int = NULL,
+@Contador_Inteiros int = NULL,
+@Preço decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+-- the pieces of a fractioned item (its counter) are charged at the highest of their prices
+UPDATE [Movimentação] SET [Preço Original] = ISNULL([Preço Original], [Preço]), [Preço] = @Preço
+WHERE [MESA] = @Mesa AND [Contador Inteiros] = @Contador_Inteiros
 GO
 CREATE PROCEDURE [Vendas_Geral_Troca_Qtde]
-@arzMesa decimal(18,4) = NULL,
-@arzCodigo decimal(18,4) = NULL,
-@arzCount decimal(18,4) = NULL,
-@arzQuantidade decimal(18,4) = NULL,
-@arzPonto decimal(18,4) = NULL,
-@arzCredito decimal(18,4) = NULL,
-@orgQuantidade decimal(18,4) = NULL
+@Mesa int = NULL,
+@Código_Produto float = NULL,
+@Contador_Inteiros int = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Pontos decimal(18,4) = NULL,
+@Créditos decimal(18,4) = NULL,
+@Quantidade_Original decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+UPDATE [Movimentação] SET [Quantidade] = @Quantidade, [Pontos] = @Pontos, [Créditos] = @Créditos, [Quantidade Original] = @Quantidade_Original
+WHERE [MESA] = @Mesa AND [Código Produto] = @Código_Produto AND [Contador Inteiros] = @Contador_Inteiros
 GO
 CREATE PROCEDURE [Vendas_Geral_Update_Produto]
 @MESA int = NULL,
-@CodigoAntigo decimal(18,4) = NULL,
+@CodigoAntigo float = NULL,
 @Terminal int = NULL,
-@Inteiro decimal(18,4) = NULL,
-@CodigoNovo decimal(18,4) = NULL,
-@Produto varchar(255) = NULL,
+@Contador_Inteiros int = NULL,
+@CodigoNovo float = NULL,
+@Produto varchar(100) = NULL,
 @Preço decimal(18,4) = NULL,
-@Impressora varchar(255) = NULL,
-@Servico bit = NULL,
-@Consumação varchar(255) = NULL,
+@Local_Impressão varchar(100) = NULL,
+@Cobrar_Serviço bit = NULL,
+@Cobrar_Consumação bit = NULL,
 @Imposto decimal(18,4) = NULL,
-@Ponto decimal(18,4) = NULL,
-@Tributo decimal(18,4) = NULL,
-@Credito decimal(18,4) = NULL
+@Pontos decimal(18,4) = NULL,
+@Tributo varchar(10) = NULL,
+@Créditos decimal(18,4) = NULL
 AS
-UPDATE [Movimentação] SET [Terminal] = @Terminal, [Produto] = @Produto, [Preço] = @Preço, [Consumação] = @Consumação, [Imposto] = @Imposto, [Tributo] = @Tributo WHERE [MESA] = @MESA
+-- an item of a table (its product and counter) becomes another product
+UPDATE [Movimentação] SET [Código Produto] = @CodigoNovo, [Nome Produto] = @Produto, [Produto] = @Produto, [Preço] = @Preço, [Terminal] = @Terminal,
+  [Local Impressão] = @Local_Impressão, [Cobrar Serviço] = @Cobrar_Serviço, [Cobrar Consumação] = @Cobrar_Consumação, [Imposto] = @Imposto,
+  [Pontos] = @Pontos, [Tributo] = @Tributo, [Créditos] = @Créditos
+WHERE [MESA] = @MESA AND [Código Produto] = @CodigoAntigo AND [Contador Inteiros] = @Contador_Inteiros
 GO
 CREATE PROCEDURE [Vendas_Seleciona_Infos_Cartao_Gerado]
 @ds_auxiliar_1 varchar(255) = NULL
