@@ -10989,14 +10989,26 @@ AS
 SELECT * FROM [pedido]
 GO
 CREATE PROCEDURE [getCombos]
-@p1 varchar(255) = NULL
+@NumeroLoja int = NULL
 AS
-SELECT * FROM [Combo]
+-- the store's combos with their discount, how many items they take and from how many subgroups
+SELECT C.[codigo] AS [CodigoCombo], MAX(C.[Descricao]) AS [DescricaoCombo], MAX(C.[ValorDesconto]) AS [ValorDesconto],
+  (SELECT ISNULL(SUM(S.[QuantidadeItens]), 0) FROM [ComboSubgrupo] S WHERE S.[CODIGOCOMBO] = C.[codigo] AND S.[CODIGOLOJA] = @NumeroLoja) AS [TotalItens],
+  (SELECT COUNT(*) FROM [ComboSubgrupo] S WHERE S.[CODIGOCOMBO] = C.[codigo] AND S.[CODIGOLOJA] = @NumeroLoja) AS [TotalSubgrupos]
+FROM [Combo] C
+WHERE C.[CodigoLoja] = @NumeroLoja
+GROUP BY C.[codigo]
 GO
 CREATE PROCEDURE [getCombosEstoque]
-@p1 varchar(255) = NULL
+@NumeroLoja int = NULL
 AS
-SELECT * FROM [Combo]
+-- the products each combo's subgroups take, with the subgroup's and the combo's names
+SELECT E.[CODIGOCOMBO] AS [CodigoCombo], E.[CodigoSubGrupo] AS [CodigoSubgrupo], E.[CodigoEstoque],
+  P.[Subgrupo] AS [DescricaoSubGrupo],
+  (SELECT TOP 1 C.[Descricao] FROM [Combo] C WHERE C.[codigo] = E.[CODIGOCOMBO] AND C.[CodigoLoja] = @NumeroLoja) AS [DescricaoCombo]
+FROM [ComboEstoque] E
+LEFT JOIN [Estoque] P ON P.[Código Produto] = E.[CodigoEstoque] AND P.[Loja] = @NumeroLoja
+WHERE E.[CODIGOLOJA] = @NumeroLoja
 GO
 CREATE PROCEDURE [GetCombosItensPorCombo]
 @p1 varchar(255) = NULL
@@ -11004,9 +11016,12 @@ AS
 SELECT * FROM [Combo]
 GO
 CREATE PROCEDURE [getCombosSubgrupo]
-@p1 varchar(255) = NULL
+@NumeroLoja int = NULL
 AS
-SELECT * FROM [Combo]
+-- how many items each combo takes from each of its subgroups
+SELECT [CODIGOCOMBO] AS [CodigoCombo], [CodigoSubGrupo] AS [CodigoSubgrupo], [QuantidadeItens]
+FROM [ComboSubgrupo]
+WHERE [CODIGOLOJA] = @NumeroLoja
 GO
 CREATE PROCEDURE [GetProdutosAdicionais]
 @p1 decimal(18,4) = NULL,
@@ -15432,9 +15447,15 @@ UPDATE [Movimentação] SET [Código Produto] = @CodigoNovo, [Nome Produto] = @P
 WHERE [MESA] = @MESA AND [Código Produto] = @CodigoAntigo AND [Contador Inteiros] = @Contador_Inteiros
 GO
 CREATE PROCEDURE [Vendas_Seleciona_Infos_Cartao_Gerado]
-@ds_auxiliar_1 varchar(255) = NULL
+@Cartao decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+-- a door card's holder, consumption terms and what the card has consumed so far
+SELECT G.[Cartão], G.[Código Cliente], G.[Nome Cliente], G.[RG], G.[Telefone], G.[Homem], G.[consumação] AS [Consumação],
+  G.[Valor Consumação Homem], G.[Valor Consumação Mulher], G.[Limite], G.[Loja Cliente], G.[Pre Pago],
+  CASE WHEN ISNULL(G.[Maior18], 1) = 1 THEN 0 ELSE 1 END AS [Menor de Idade],
+  (SELECT ISNULL(SUM(M.[Quantidade] * M.[Preço]), 0) FROM [Movimentação] M WHERE M.[MESA] = G.[Cartão]) AS [Consumido]
+FROM [Cartoes Gerados] G
+WHERE G.[Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Vendas_Seleciona_Mesa_Agrupada]
 @Mesa int = NULL
