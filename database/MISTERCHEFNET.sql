@@ -13087,6 +13087,8 @@ CREATE PROCEDURE [PEDIDO_TOTAIS]
 @FLG_RETIRADA bit = NULL,
 @TIPO_DESPESA int = NULL
 AS
+-- the order's totals from its active items, with the store's delivery fee unless it is picked up:
+-- @TIPO_DESPESA 1 the fee is a percentage of the goods, 2 a fixed value, any other none
 DECLARE @Mercadorias decimal(18,4), @Desconto decimal(18,4), @Quantidade decimal(18,4), @Taxa decimal(18,4), @Despesa decimal(18,4)
 SELECT @Mercadorias = ISNULL(SUM([SUBTOTAL]), 0), @Desconto = ISNULL(SUM(ISNULL([DESCONTO_ITEM], 0) + ISNULL([DESCONTO_PEDIDO], 0) + ISNULL([DescontoSocioTorcedor], 0)), 0),
        @Quantidade = ISNULL(SUM([Quantidade]), 0)
@@ -13094,7 +13096,7 @@ FROM [pedido_item] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND I
 SELECT TOP 1 @Taxa = CONVERT(decimal(18,4), ISNULL(NULLIF([Taxa Entrega], ''), '0')) FROM [Configurações Entrega]
 SET @Despesa = CASE WHEN ISNULL(@FLG_RETIRADA, 0) = 1 THEN 0
                     WHEN @TIPO_DESPESA = 1 THEN ROUND((@Mercadorias - @Desconto) * ISNULL(@Taxa, 0) / 100, 2)
-                    WHEN @TIPO_DESPESA = 2 THEN ISNULL(@Taxa, 0) * @Quantidade
+                    WHEN @TIPO_DESPESA = 2 THEN ISNULL(@Taxa, 0)
                     ELSE 0 END
 UPDATE [pedido] SET [TOTAL_MERCADORIAS] = @Mercadorias, [Subtotal] = @Mercadorias - @Desconto, [Desconto] = @Desconto,
   [DESPESA_SERVICO] = @Despesa, [TOTAL] = @Mercadorias - @Desconto + @Despesa, [FLG_RETIRADA] = ISNULL(@FLG_RETIRADA, 0), [DT_ATUALIZACAO] = GETDATE()
