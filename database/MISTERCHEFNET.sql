@@ -12172,12 +12172,15 @@ INSERT INTO [Modelo_Loja] ([Id_ModeloLoja], [Codigo], [MODELOLOJA], [Descricao],
 VALUES (CONVERT(varchar(50), @Codigo), @Codigo, @Nome, @Desc, @Operador, GETDATE())
 GO
 CREATE PROCEDURE [Modelo_Loja_Seleciona_Modelo]
+@Codigo varchar(50) = NULL
 AS
-SELECT * FROM [Modelo_Loja]
+-- the stores that use the model (its deletion is refused while any does)
+SELECT [Código Loja], [Nome Loja] FROM [Lojas] WHERE [ID_MODELOLOJA] = @Codigo
 GO
 CREATE PROCEDURE [Modelo_Loja_Seleciona_NOME]
+@Nome varchar(50) = NULL
 AS
-SELECT * FROM [Modelo_Loja]
+SELECT * FROM [Modelo_Loja] WHERE [MODELOLOJA] = @Nome
 GO
 CREATE PROCEDURE [Modelo_Loja_Seleciona_Registro]
 @Codigo int = NULL
