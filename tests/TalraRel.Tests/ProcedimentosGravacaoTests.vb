@@ -3,7 +3,8 @@ Imports Xunit
 
 ''' <summary>
 ''' Jobs of the back office that rest on the procedures of database/ mended for issue 26 (second
-''' half): a product register filtered by its criterion, a quote approved into a sales order that
+''' half): a product register filtered by its criterion, the store-model register saving and
+''' filtering, a quote approved into a sales order that
 ''' is read back whole, on a customer and products of store 1 the tests seed.
 ''' </summary>
 Public Class ProcedimentosGravacaoTests
@@ -38,6 +39,7 @@ Public Class ProcedimentosGravacaoTests
                           "DELETE FROM [DAV_EMITIDOS] WHERE [ID_REFERENCIA] IN (SELECT [ID_ORCAMENTO] FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente & "); " &
                           "DELETE FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente & "; " &
                           "DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cliente & "; " &
+                          "DELETE FROM [Modelo_Loja] WHERE [MODELOLOJA] LIKE 'TESTE I26B%'; " &
                           "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR [Nome Produto] = 'TESTE I26B TAXA'")
     End Sub
 
@@ -70,6 +72,38 @@ Public Class ProcedimentosGravacaoTests
         Assert.Equal({"TESTE I26B CAFE"}, achados("Nome Produto|I26B CAFE"))
         Assert.Equal({"TESTE I26B CAFE", "TESTE I26B SUCO"}, achados("Grupo|I26B BEBIDAS").OrderBy(Function(n) n))
         Assert.Equal({"TESTE I26B SUCO"}, achados("Código|" & Produto2))
+    End Sub
+
+    ' Cadastros ▸ Modelo de Loja: a new model is saved with its name, description and operator, a
+    ' changed description is saved over it, and the list filtered by description finds it
+    <Fact>
+    Public Sub ModeloLojaGravadoAlteradoEFiltrado()
+        Dim filtrados As New List(Of String)
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Modelo_Loja)(
+            Sub() FuncoesDados.TelaCadastroModeloLoja(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "BbMenuNovo")
+                CType(Tela.Membro(t, "txtNome"), Control).Text = "TESTE I26B MODELO"
+                CType(Tela.Membro(t, "txtDesc"), Control).Text = "TESTE I26B PRIMEIRA"
+                Tela.Clica(t, "BbMenuNovo")
+                Tela.Clica(t, "BbMenuCancelar")
+                Dim codigo = Ambiente.Consulta("SELECT [ID_MODELOLOJA] FROM [Modelo_Loja] WHERE [MODELOLOJA] = 'TESTE I26B MODELO'").Rows(0)(0)
+                t.GetType().GetMethod("SelecionaRegistro", Flags).Invoke(t, {CStr(codigo), False})
+                CType(Tela.Membro(t, "txtDesc"), Control).Text = "TESTE I26B SEGUNDA"
+                Tela.Clica(t, "BbGravar")
+                CType(Tela.Membro(t, "cBoxPesquisa"), ComboBox).SelectedIndex = 1      ' Descrição
+                CType(Tela.Membro(t, "txtBuscaRapida"), Control).Text = "I26B SEG"
+                t.GetType().GetMethod("FiltraGrade", Flags).Invoke(t, Nothing)
+                Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                filtrados.AddRange(Enumerable.Range(0, grade.DataRowCount).Select(Function(i) Convert.ToString(grade.GetRowCellValue(i, "MODELOLOJA"))))
+            End Sub)
+        Assert.Equal({"Deseja cadastrar mais fichas?", "Gravar esta ficha?"}, mensagens)
+        Dim linha = Ambiente.Consulta("SELECT [Descricao], [Operador], [Codigo], [ID_MODELOLOJA] FROM [Modelo_Loja] WHERE [MODELOLOJA] = 'TESTE I26B MODELO'")
+        Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal("TESTE I26B SEGUNDA", CStr(linha.Rows(0)("Descricao")))
+        Assert.Equal("ADMINISTRADOR", CStr(linha.Rows(0)("Operador")))
+        Assert.Equal(CStr(linha.Rows(0)("Codigo")), CStr(linha.Rows(0)("ID_MODELOLOJA")))
+        Assert.Equal({"TESTE I26B MODELO"}, filtrados)
     End Sub
 
     ' J-054-69 Vendas ▸ Orçamento, Aprovar: a saved quote approved becomes a sales order of the
