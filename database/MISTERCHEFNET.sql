@@ -14964,9 +14964,11 @@ AS
 DELETE FROM [Ticket 1a1 ECF] WHERE [Nº Terminal] = @Nº_Terminal
 GO
 CREATE PROCEDURE [Ticket_1a1_ECF_Select_Ticket_Terminal]
-@Nº_Ticket decimal(18,4) = NULL
+@Nº_Ticket decimal(18,4) = NULL,
+@Nº_Terminal int = NULL
 AS
-SELECT * FROM [Ticket 1a1 ECF] WHERE (@Nº_Ticket IS NULL OR [Nº Ticket] = @Nº_Ticket)
+-- the terminal's one-by-one ticket still to be printed (none once it is printed)
+SELECT * FROM [Ticket 1a1 ECF] WHERE [Nº Ticket] = @Nº_Ticket AND [Nº Terminal] = @Nº_Terminal AND ISNULL([Impresso], 0) = 0
 GO
 CREATE PROCEDURE [Tickets_Carrega_Grade]
 @Loja int = NULL
