@@ -13892,6 +13892,30 @@ IF @TipoTabela = 'IPI'
     FROM [Estoque] D INNER JOIN [Estoque] O ON O.[Código Produto] = D.[Código Produto] AND O.[Loja] = @Loja
     WHERE D.[Código Produto] = @Codigo AND D.[Loja] = @LojaDestino
 GO
+CREATE PROCEDURE [Produto_Cofins_Copia_Loja]
+@Codigo float = NULL,
+@Loja int = NULL,
+@LojaDestino int = NULL,
+@Operador varchar(100) = NULL
+AS
+EXEC [Produto_] 'Cofins', @Codigo, @Loja, @LojaDestino, @Operador
+GO
+CREATE PROCEDURE [Produto_IPI_Copia_Loja]
+@Codigo float = NULL,
+@Loja int = NULL,
+@LojaDestino int = NULL,
+@Operador varchar(100) = NULL
+AS
+EXEC [Produto_] 'IPI', @Codigo, @Loja, @LojaDestino, @Operador
+GO
+CREATE PROCEDURE [Produto_PIS_Copia_Loja]
+@Codigo float = NULL,
+@Loja int = NULL,
+@LojaDestino int = NULL,
+@Operador varchar(100) = NULL
+AS
+EXEC [Produto_] 'PIS', @Codigo, @Loja, @LojaDestino, @Operador
+GO
 CREATE PROCEDURE [Produto_COFINS_Seleciona]
 @Código int = NULL
 AS
