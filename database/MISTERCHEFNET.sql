@@ -592,19 +592,39 @@ CREATE TABLE [Cartoes Gerados] (
 [Data Atualização] datetime NULL,
 [Operador] varchar(100) NULL,
 [Terminal] int NULL,
-[Maior18] bit NULL DEFAULT 0
+[Maior18] bit NULL DEFAULT 0,
+[Evento] varchar(100) NULL,
+[Promotor] varchar(100) NULL
 )
 GO
 CREATE TABLE [Cartões Ocorrencias] (
 [Data Caixa] datetime NULL,
-[Loja] int NULL
+[Loja] int NULL,
+[Nº Caixa] int NULL,
+[Operação] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Cartão] decimal(18,4) NULL,
+[Limite] decimal(18,4) NULL,
+[Novo Limite] decimal(18,4) NULL,
+[Consumação] decimal(18,4) NULL,
+[Nova Consumação] decimal(18,4) NULL,
+[Data/Hora] datetime NULL
 )
 GO
 CREATE TABLE [Cartões Ocorrencias Local] (
 [Nº Fechamento] int NULL,
 [Nº Caixa] int NULL,
 [Gravar em moviment] bit NULL DEFAULT 0,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Loja] int NULL,
+[Operação] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Cartão] decimal(18,4) NULL,
+[Limite] decimal(18,4) NULL,
+[Novo Limite] decimal(18,4) NULL,
+[Consumação] decimal(18,4) NULL,
+[Nova Consumação] decimal(18,4) NULL,
+[Data/Hora] datetime NULL
 )
 GO
 CREATE TABLE [Cartões Pagos] (
