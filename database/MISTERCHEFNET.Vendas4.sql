@@ -193,3 +193,98 @@ AS
 INSERT INTO [Cartões Ocorrencias Local] ([Data Caixa], [Operação], [Operador], [Cartão], [Nº Caixa], [Limite], [Novo Limite], [Consumação], [Nova Consumação], [Loja], [Data/Hora], [Gravar em moviment])
 VALUES (@Data_Caixa, @Operacao, @Operador, @Cartao, @Caixa, @Limite, @Novo_Limite, @Consumacao, @Nova_Consumacao, @Loja, GETDATE(), 1)
 GO
+CREATE PROCEDURE [CONSIGNACAO_ITEM_RETORNO]
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@SEQ_ITEM_PEDIDO int = NULL,
+@QTDE_RETORNADA decimal(18,4) = NULL
+AS
+-- the quantity of the consigned item that came back; without a quantity the entry is undone
+UPDATE [pedido_item] SET [QTDE_RETORNADA] = @QTDE_RETORNADA, [DT_ATUALIZACAO] = GETDATE()
+WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] = @SEQ_ITEM_PEDIDO
+GO
+CREATE PROCEDURE [CONSIGNACAO_RETORNO]
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@ID_PEDIDO_ENTRADA int = NULL
+AS
+-- the consignment of the order is received (its items came back or were sold); when the return failed after creating
+-- the order of the returned goods (@ID_PEDIDO_ENTRADA), that order is cancelled and the consignment stays open
+IF @ID_PEDIDO_ENTRADA IS NULL
+BEGIN
+  UPDATE [pedido] SET [Consignado] = '1', [DT_ATUALIZACAO] = GETDATE()
+  WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL
+  UPDATE [pedido_item] SET [CONSIGNADO] = '1', [DT_ATUALIZACAO] = GETDATE() WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA
+END
+ELSE
+  UPDATE [pedido] SET [STATUS_INICIAL] = [STATUS], [STATUS_FINAL] = 9, [STATUS] = 9, [DT_ALTERACAO] = GETDATE(), [DT_ATUALIZACAO] = GETDATE()
+  WHERE [ID_PEDIDO] = @ID_PEDIDO_ENTRADA AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL
+GO
+CREATE PROCEDURE [PEDIDO_UPDATE]
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@DT_ENTREGA datetime = NULL,
+@ENT_CEP varchar(10) = NULL,
+@ENT_LOGRADOURO varchar(100) = NULL,
+@ENT_BAIRRO varchar(100) = NULL,
+@ENT_NUMERO varchar(100) = NULL,
+@ENT_COMPLEMENTO varchar(255) = NULL,
+@ENT_CIDADE varchar(100) = NULL,
+@ENT_UF varchar(100) = NULL,
+@OBSERVACAO varchar(255) = NULL,
+@DT_RETORNO_PREVISTO datetime = NULL,
+@NR_CUPOM int = NULL,
+@FLG_RETIRADA bit = NULL,
+@NR_CAIXA int = NULL
+AS
+-- the order's delivery, return date, notes, receipt and register as the order screen holds them; answers the order's number
+UPDATE [pedido] SET [DT_ENTREGA] = @DT_ENTREGA, [ENT_CEP] = @ENT_CEP, [ENT_LOGRADOURO] = @ENT_LOGRADOURO, [ENT_BAIRRO] = @ENT_BAIRRO,
+  [ENT_NUMERO] = @ENT_NUMERO, [ENT_COMPLEMENTO] = @ENT_COMPLEMENTO, [ENT_CIDADE] = @ENT_CIDADE, [ENT_UF] = @ENT_UF, [OBSERVACAO] = @OBSERVACAO,
+  [DT_RETORNO_PREVISTO] = @DT_RETORNO_PREVISTO, [Nº Cupom] = @NR_CUPOM, [FLG_RETIRADA] = ISNULL(@FLG_RETIRADA, 0), [Nº Caixa] = @NR_CAIXA, [DT_ATUALIZACAO] = GETDATE()
+WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL
+SELECT @ID_PEDIDO AS [ID_PEDIDO]
+GO
+CREATE PROCEDURE [PRODIDENT_DISPONIVEL_SELECT]
+@Codigo_Produto float = NULL,
+@Loja int = NULL,
+@Busca varchar(100) = NULL
+AS
+-- the product's identifiers free to go with an order item: available (status 0) and on no order item not yet returned;
+-- @Busca: part of the identifier's code
+SELECT n.[ID_IDENT], n.[COD_IDENT], n.[Código Produto], n.[COD_STATUS], n.[DT_ATUALIZACAO]
+FROM [PRODUTO_NUMIDENT] n
+WHERE n.[Código Produto] = @Codigo_Produto AND n.[Loja] = @Loja AND ISNULL(n.[COD_STATUS], 0) = 0
+  AND NOT EXISTS (SELECT 1 FROM [PEDIDOITEM_IDENTIFICADOR] pi WHERE pi.[Id_Identificacao] = n.[ID_IDENT] AND pi.[DT_RETORNO] IS NULL)
+  AND (ISNULL(@Busca, '') = '' OR CONVERT(varchar(30), n.[COD_IDENT]) LIKE '%' + @Busca + '%')
+ORDER BY n.[COD_IDENT]
+GO
+CREATE PROCEDURE [PEDIDOITEM_IDENTIFICADOR_Update]
+@ID_IDENTIFICACAO int = NULL
+AS
+-- the identifier came back: its open link to an order item gets the return date
+UPDATE [PEDIDOITEM_IDENTIFICADOR] SET [DT_RETORNO] = GETDATE() WHERE [Id_Identificacao] = @ID_IDENTIFICACAO AND [DT_RETORNO] IS NULL
+GO
+CREATE PROCEDURE [VALIDA_ITEM_IDENTIFICADORES]
+@ID_PEDIDO int = NULL,
+@Loja int = NULL,
+@SEQ_ITEM_PEDIDO int = NULL
+AS
+-- the order item, when it takes identifiers and has fewer linked than its quantity (no row: nothing left to specify)
+SELECT i.[ID_PEDIDO], i.[SEQ_ITEM_PEDIDO], i.[Código Produto], i.[Quantidade],
+  (SELECT COUNT(*) FROM [PEDIDOITEM_IDENTIFICADOR] pi WHERE pi.[ID_PEDIDO] = CONVERT(varchar(50), i.[ID_PEDIDO]) AND pi.[Código Loja] = i.[ID_LOJA] AND pi.[SEQ_ITEM_PEDIDO] = i.[SEQ_ITEM_PEDIDO]) AS [VINCULOS]
+FROM [pedido_item] i
+WHERE i.[ID_PEDIDO] = @ID_PEDIDO AND i.[ID_LOJA] = @Loja AND i.[SEQ_ITEM_PEDIDO] = @SEQ_ITEM_PEDIDO
+  AND ISNULL(i.[PERMITE_NUMIDENTIFICACAO], 0) = 1 AND ISNULL(i.[STATUS], 0) = 0
+  AND ISNULL(i.[Quantidade], 0) > (SELECT COUNT(*) FROM [PEDIDOITEM_IDENTIFICADOR] pi WHERE pi.[ID_PEDIDO] = CONVERT(varchar(50), i.[ID_PEDIDO]) AND pi.[Código Loja] = i.[ID_LOJA] AND pi.[SEQ_ITEM_PEDIDO] = i.[SEQ_ITEM_PEDIDO])
+GO
+CREATE PROCEDURE [DAV_EMITIDOS_Atualizar]
+@ID_DAV int = NULL,
+@Loja int = NULL,
+@Impresso_ECF bit = NULL,
+@COO int = NULL
+AS
+-- the DAV was printed on the fiscal printer: the order (with the COO of the print) or the quote it was issued for is marked printed
+UPDATE [pedido] SET [FLG_ECF] = @Impresso_ECF, [COO] = @COO, [DT_ATUALIZACAO] = GETDATE()
+WHERE [ID_DAV] = @ID_DAV AND [ID_LOJA] = @Loja AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL
+UPDATE [ORCAMENTO] SET [FLG_ECF] = @Impresso_ECF, [DTALTERACAO] = GETDATE() WHERE [ID_DAV] = @ID_DAV AND [Código Loja] = @Loja
+GO
