@@ -288,3 +288,189 @@ UPDATE [pedido] SET [FLG_ECF] = @Impresso_ECF, [COO] = @COO, [DT_ATUALIZACAO] = 
 WHERE [ID_DAV] = @ID_DAV AND [ID_LOJA] = @Loja AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL
 UPDATE [ORCAMENTO] SET [FLG_ECF] = @Impresso_ECF, [DTALTERACAO] = GETDATE() WHERE [ID_DAV] = @ID_DAV AND [Código Loja] = @Loja
 GO
+CREATE PROCEDURE [Seleciona_Cliente_Codigo]
+@Pesquisar_Por varchar(50) = NULL,
+@Codigo_Cliente int = NULL,
+@Texto_Pesquisa varchar(100) = NULL,
+@Loja int = NULL
+AS
+-- the store's customer searched the way the screen's combo says: "Código" by @Codigo_Cliente, "Telefone" or "Código Externo" by @Texto_Pesquisa
+SELECT * FROM [Clientes]
+WHERE [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
+  AND ((@Pesquisar_Por = 'Código' AND [Código Cliente] = @Codigo_Cliente)
+    OR (@Pesquisar_Por = 'Telefone' AND [Telefone] = @Texto_Pesquisa)
+    OR (@Pesquisar_Por = 'Código Externo' AND (CONVERT(varchar(30), [Código Externo]) = @Texto_Pesquisa OR CONVERT(varchar(30), [CodigoExterno]) = @Texto_Pesquisa)))
+ORDER BY [Código Cliente]
+GO
+CREATE PROCEDURE [Penduras_Seleciona_Penduras_Cliente]
+@Codigo_Cliente int = NULL,
+@Loja int = NULL
+AS
+-- the customer's signed tabs (receipts hung on the account) still standing, each with whether it was paid from the customer's credit
+SELECT [Nº Cupom], [Data Caixa] AS [Data Pendura], [Saida] AS [Valor], CAST(ISNULL([Pre Pago], 0) AS bit) AS [Crédito], [Nº Caixa]
+FROM [Conta Corrente Assinada]
+WHERE [Código Cliente] = @Codigo_Cliente AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 AND ISNULL([Saida], 0) > 0
+ORDER BY [Data Caixa], [CONTROLE]
+GO
+CREATE PROCEDURE [Credito_Pendura_Inserir]
+@Codigo_Cliente int = NULL,
+@Loja int = NULL,
+@Valor decimal(18,4) = NULL
+AS
+-- a credit put on the customer's signed account, which later tabs are paid from
+INSERT INTO [Conta Corrente Assinada] ([Data Operação], [Data Caixa], [Código Cliente], [Loja], [Loja Cliente], [Entrada], [Saida], [Deletado], [Pre Pago])
+VALUES (GETDATE(), GETDATE(), @Codigo_Cliente, @Loja, @Loja, @Valor, 0, 0, 1)
+UPDATE [Conta Corrente Assinada] SET [N Controle] = [CONTROLE] WHERE [CONTROLE] = SCOPE_IDENTITY()
+GO
+CREATE PROCEDURE [Deleta_Cupom_Verifica_Pendura_Credito]
+@Cupom int = NULL,
+@Caixa int = NULL,
+@Data_Caixa datetime = NULL,
+@Loja int = NULL
+AS
+-- the receipt's tab on a signed account: its customer, amount and whether it was paid from the customer's credit
+SELECT [Nº Cupom], CAST(ISNULL([Pre Pago], 0) AS bit) AS [Crédito], [Código Cliente], [Saida] AS [Valor]
+FROM [Conta Corrente Assinada]
+WHERE [Nº Cupom] = @Cupom AND [Nº Caixa] = @Caixa AND [Data Caixa] = @Data_Caixa AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 AND ISNULL([Saida], 0) > 0
+GO
+CREATE PROCEDURE [Deleta_Cupom_Devolve_Credito_Cliente]
+@Codigo_Cliente int = NULL,
+@Loja int = NULL,
+@Valor decimal(18,4) = NULL
+AS
+-- a deleted receipt's tab paid from the customer's credit gives the amount back as credit
+INSERT INTO [Conta Corrente Assinada] ([Data Operação], [Data Caixa], [Código Cliente], [Loja], [Loja Cliente], [Entrada], [Saida], [Deletado], [Pre Pago])
+VALUES (GETDATE(), GETDATE(), @Codigo_Cliente, @Loja, @Loja, @Valor, 0, 0, 1)
+UPDATE [Conta Corrente Assinada] SET [N Controle] = [CONTROLE] WHERE [CONTROLE] = SCOPE_IDENTITY()
+GO
+CREATE PROCEDURE [Deleta_Cupom_Pendura]
+@Cupom int = NULL,
+@Caixa int = NULL,
+@Data_Caixa datetime = NULL,
+@Loja int = NULL
+AS
+-- the deleted receipt's tab leaves the signed account (kept, flagged as deleted)
+UPDATE [Conta Corrente Assinada] SET [Deletado] = 1, [Data Delete] = GETDATE()
+WHERE [Nº Cupom] = @Cupom AND [Nº Caixa] = @Caixa AND [Data Caixa] = @Data_Caixa AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 AND ISNULL([Saida], 0) > 0
+GO
+CREATE PROCEDURE [Deleta_Cupom]
+@Cupom int = NULL,
+@Caixa int = NULL,
+@Data_Caixa datetime = NULL,
+@Loja int = NULL,
+@Local bit = NULL,
+@GuidVenda varchar(50) = NULL
+AS
+-- the deleted receipt's payments leave the till: the register's own table (@Local) or the server's
+-- unused: @GuidVenda (the till's rows keep no sale GUID; the receipt is found by its number, register, day and store)
+IF ISNULL(@Local, 0) = 1
+  DELETE FROM [Caixa Local] WHERE [Nº Cupom] = @Cupom AND [nº caixa] = CONVERT(varchar(100), @Caixa) AND [Data Caixa] = @Data_Caixa AND [Loja] = @Loja
+ELSE
+  DELETE FROM [Caixa] WHERE [nº cupom] = @Cupom AND [nº caixa] = @Caixa AND [data caixa] = @Data_Caixa AND [loja] = @Loja
+GO
+CREATE PROCEDURE [Deleta_Cupom_Cartao_Pago]
+@Cupom int = NULL,
+@Caixa int = NULL,
+@Data_Caixa datetime = NULL,
+@Loja int = NULL,
+@Local bit = NULL,
+@GuidVenda varchar(50) = NULL
+AS
+-- the consumption cards the deleted receipt paid are no longer paid: the register's own table (@Local) or the server's
+-- (there, of the sale @GuidVenda when given)
+IF ISNULL(@Local, 0) = 1
+  DELETE FROM [Cartões Pagos Local] WHERE [Nº Cupom] = @Cupom AND [Nº Caixa] = @Caixa AND [Data Caixa] = @Data_Caixa AND [Loja] = @Loja
+ELSE
+  DELETE FROM [Cartões Pagos] WHERE [Nº Cupom] = @Cupom AND [Nº Caixa] = @Caixa AND [Data Caixa] = @Data_Caixa AND [Loja] = @Loja
+    AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
+GO
+CREATE PROCEDURE [Divide_Cupom_Update_Tipo_Pagamento]
+@Mesa int = NULL,
+@Contador int = NULL,
+@Tipo_Pagamento varchar(100) = NULL
+AS
+-- the form of payment of one part of the table's divided bill
+UPDATE [Divide Cupom] SET [Nome Pagamento] = @Tipo_Pagamento WHERE [Mesa] = @Mesa AND [Contador] = @Contador
+GO
+CREATE PROCEDURE [ComissoesCanceladasLocal_Insert]
+@CodigoVendedor int = NULL,
+@DataHora datetime = NULL,
+@Nº_Cupom int = NULL,
+@Valor decimal(18,4) = NULL,
+@Operador varchar(255) = NULL,
+@Periodo varchar(100) = NULL,
+@Repique bit = NULL,
+@Loja int = NULL,
+@IsEntrega bit = NULL,
+@IsRetirada bit = NULL,
+@CaixaNumero int = NULL,
+@Data_Caixa datetime = NULL,
+@GravarEmMoviment bit = NULL,
+@ValorBase decimal(18,4) = NULL,
+@EntregaProgramada bit = NULL,
+@TempoPrevisto int = NULL,
+@TempoEntrega int = NULL,
+@TempoRetirada decimal(18,4) = NULL,
+@TempoSaida int = NULL,
+@bRetirouNoBalcao bit = NULL,
+@LojaCliente int = NULL,
+@CodigoCliente int = NULL,
+@expLive bit = NULL,
+@guidNFE varchar(50) = NULL,
+@guidVenda varchar(50) = NULL,
+@ComissaoServico bit = NULL,
+@ComissaoAgente bit = NULL
+AS
+-- the commission of a cancelled sale, with the arguments of ComissoesLocal_Insert: an entry taking the amount (and its base) back
+INSERT INTO [Comissões Local] ([Código Vendedor], [Data/Hora], [Nº Cupom], [Valor], [Operador], [Período], [Repique], [Loja], [Entrega], [Retirada], [Nº Caixa], [Data Caixa], [Gravar em moviment], [Valor Base], [Entrega_Programada], [Tempo Combinado], [Tempo Entrega], [Tempo Total Entrega], [Tempo Preparo], [Retirada Balcão], [Loja Cliente], [Código Cliente], [Exportar Live], [GuidNfe], [GuidVenda], [Comissão Serviço], [ComissaoAgenteTuristico])
+VALUES (@CodigoVendedor, @DataHora, @Nº_Cupom, -ABS(ISNULL(@Valor, 0)), @Operador, @Periodo, @Repique, @Loja, @IsEntrega, @IsRetirada, @CaixaNumero, @Data_Caixa, @GravarEmMoviment, -ABS(ISNULL(@ValorBase, 0)), @EntregaProgramada, @TempoPrevisto, @TempoEntrega, @TempoRetirada, @TempoSaida, @bRetirouNoBalcao, @LojaCliente, @CodigoCliente, @expLive, @guidNFE, @guidVenda, @ComissaoServico, @ComissaoAgente)
+GO
+CREATE PROCEDURE [Tablita_Funcionario_Update]
+@Atendente int = NULL,
+@Loja int = NULL,
+@Tablita_Inicio decimal(18,4) = NULL,
+@Tablita_Fim decimal(18,4) = NULL,
+@Tablita_Atual decimal(18,4) = NULL
+AS
+-- the block of pads (tablitas) on the waiter's record: from, to and the last one used; none clears it
+UPDATE [Funcionários] SET [Tablita Início] = @Tablita_Inicio, [Tablita Fim] = @Tablita_Fim, [Tablita Atual] = @Tablita_Atual
+WHERE [Código Funcionário] = @Atendente AND [Loja] = @Loja
+GO
+CREATE PROCEDURE [Tablita_Insert_Registro]
+@Tablita_Inicio float = NULL,
+@Tablita_Fim float = NULL,
+@Operador varchar(50) = NULL,
+@Data_Operacao datetime = NULL,
+@Atendente int = NULL,
+@Loja int = NULL
+AS
+-- the block of pads handed to the waiter, who handed it and when
+INSERT INTO [Tablitas] ([Tablita Início], [Tablita Fim], [Operador], [Data Operação], [Código Funcionário], [Loja])
+VALUES (@Tablita_Inicio, @Tablita_Fim, @Operador, @Data_Operacao, @Atendente, @Loja)
+GO
+CREATE PROCEDURE [Repete_Pedido_Anterior]
+@Data_Caixa datetime = NULL,
+@Cupom int = NULL,
+@Codigo_Cliente int = NULL,
+@Loja int = NULL
+AS
+-- the items the customer bought on the receipt of that register day, to be sold again, each with the product's price today
+SELECT P.[Garçom], P.[Código Produto], P.[Quantidade], E.[Preço Venda] AS [Preço Atual], P.[Preço], P.[Observação], P.[Período], P.[Contador Inteiros],
+  ISNULL(P.[1/3], 0) AS [1/3], P.[Promotor], P.[Código Cliente], P.[Baixa de Estoque], P.[Loja Cliente], P.[Código Adicional], P.[AcrescimoFracionado], P.[IdFracao]
+FROM [Produto] P
+LEFT JOIN [Estoque] E ON E.[Código Produto] = P.[Código Produto] AND E.[Loja] = P.[Loja]
+WHERE P.[Data Caixa] = @Data_Caixa AND P.[Nº Cupom] = @Cupom AND P.[Código Cliente] = @Codigo_Cliente AND P.[Loja] = @Loja
+ORDER BY P.[Contador Inteiros]
+GO
+CREATE PROCEDURE [Retorna_Tempo_Restante_HappyHour]
+@Codigo_Produto float = NULL
+AS
+-- the happy hours of the product running now (today within their days and hours), with the minutes left to their end
+SELECT H.[CodProdutoPai], H.[CodProdutoHappyHour], H.[CodLoja], H.[HoraInicio], H.[HoraTermino],
+  DATEDIFF(MINUTE, GETDATE(), CONVERT(datetime, CONVERT(varchar(10), GETDATE(), 120) + ' ' + H.[HoraTermino])) AS [Tempo Restante]
+FROM [ProdutoHappyHour] H
+WHERE H.[CodProdutoPai] = @Codigo_Produto
+  AND (H.[DataInicio] IS NULL OR H.[DataInicio] <= GETDATE()) AND (H.[DataTermino] IS NULL OR H.[DataTermino] >= CONVERT(varchar(10), GETDATE(), 120))
+  AND CONVERT(datetime, CONVERT(varchar(10), GETDATE(), 120) + ' ' + H.[HoraInicio]) <= GETDATE()
+  AND CONVERT(datetime, CONVERT(varchar(10), GETDATE(), 120) + ' ' + H.[HoraTermino]) > GETDATE()
+GO

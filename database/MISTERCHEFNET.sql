@@ -3552,6 +3552,8 @@ CREATE TABLE [Funcionários] (
 [Loja] int NULL,
 [Nome Funcionário] varchar(100) NULL,
 [Tablita Atual] decimal(18,4) NULL,
+[Tablita Início] decimal(18,4) NULL,
+[Tablita Fim] decimal(18,4) NULL,
 [Senha] varchar(100) NULL,
 [Comissão] varchar(100) NULL,
 [Repique] varchar(100) NULL,
@@ -5841,7 +5843,9 @@ CREATE TABLE [Produto] (
 [ValorLiquido] decimal(18,4) NULL,
 [Acrescimo] decimal(18,4) NULL,
 [OfertaFidelidadeWeb] bit NULL,
-[SAT] bit NULL
+[SAT] bit NULL,
+[AcrescimoFracionado] decimal(18,4) NULL,
+[IdFracao] int NULL
 )
 GO
 CREATE TABLE [Produto Cortesia Cliente] (
