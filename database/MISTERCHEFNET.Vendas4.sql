@@ -86,12 +86,11 @@ CREATE PROCEDURE [Gera_Cartoes_Verifica_Consumo]
 @Cartao_Inicio decimal(18,4) = NULL,
 @Cartao_Fim decimal(18,4) = NULL
 AS
--- the generated cards of the range (0, 0: of every range) still open with consumption, one row a card
+-- the generated cards of the range (0, 0: of every range) still open with consumption (items not yet paid), one row a card
 SELECT M.[MESA] AS [Cartão], SUM(ISNULL(M.[Quantidade], 0) * ISNULL(M.[Preço], 0)) AS [Consumo]
 FROM [Movimentação] M
 INNER JOIN [Cartoes Gerados] C ON C.[Cartão] = M.[MESA]
-WHERE ISNULL(M.[Encerrado], 0) = 0
-  AND ((ISNULL(@Cartao_Inicio, 0) = 0 AND ISNULL(@Cartao_Fim, 0) = 0) OR (M.[MESA] >= @Cartao_Inicio AND M.[MESA] <= @Cartao_Fim))
+WHERE (ISNULL(@Cartao_Inicio, 0) = 0 AND ISNULL(@Cartao_Fim, 0) = 0) OR (M.[MESA] >= @Cartao_Inicio AND M.[MESA] <= @Cartao_Fim)
 GROUP BY M.[MESA]
 GO
 CREATE PROCEDURE [Gera_Gartoes_Limpa_Geral]
@@ -135,12 +134,12 @@ SELECT CONVERT(bigint, [Cartão]) AS [Cartão] FROM [Cartoes Gerados] WHERE [Có
 GO
 CREATE PROCEDURE [Procura_Cartoes_Carrega_Grade]
 AS
--- the generated cards, each with whether it is blocked, the time it passed the door and the sale open on it
+-- the generated cards, each with whether it is blocked, the time it passed the door and the sale of its items not yet paid
 SELECT CONVERT(bigint, C.[Cartão]) AS [Cartão], C.[Nome Cliente], C.[Código Cliente], CAST(CASE WHEN C.[consumação] IN ('1', 'True') THEN 1 ELSE 0 END AS bit) AS [Consumação],
   CAST(CASE WHEN EXISTS (SELECT 1 FROM [Cartões Bloqueados] B WHERE B.[Cartão] = C.[Cartão]) THEN 1 ELSE 0 END AS bit) AS [Bloqueado],
   C.[Homem], C.[Nascimento], C.[RG], C.[Telefone], C.[Valor Consumação], C.[Limite], C.[Evento],
   CASE WHEN ISNULL(C.[Passou Portaria], 0) = 1 THEN C.[Data Atualização] END AS [Hora Entrada], C.[Loja Cliente],
-  (SELECT MAX(M.[guidVenda]) FROM [Movimentação] M WHERE M.[MESA] = C.[Cartão] AND ISNULL(M.[Encerrado], 0) = 0) AS [GuidVenda]
+  (SELECT MAX(M.[guidVenda]) FROM [Movimentação] M WHERE M.[MESA] = C.[Cartão]) AS [GuidVenda]
 FROM [Cartoes Gerados] C
 ORDER BY C.[Cartão]
 GO
@@ -155,7 +154,7 @@ SELECT CONVERT(bigint, C.[Cartão]) AS [Cartão], C.[Nome Cliente], C.[Código C
   CAST(CASE WHEN EXISTS (SELECT 1 FROM [Cartões Bloqueados] B WHERE B.[Cartão] = C.[Cartão]) THEN 1 ELSE 0 END AS bit) AS [Bloqueado],
   C.[Homem], C.[Nascimento], C.[RG], C.[Telefone], C.[Valor Consumação], C.[Limite], C.[Evento],
   CASE WHEN ISNULL(C.[Passou Portaria], 0) = 1 THEN C.[Data Atualização] END AS [Hora Entrada], C.[Loja Cliente],
-  (SELECT MAX(M.[guidVenda]) FROM [Movimentação] M WHERE M.[MESA] = C.[Cartão] AND ISNULL(M.[Encerrado], 0) = 0) AS [GuidVenda]
+  (SELECT MAX(M.[guidVenda]) FROM [Movimentação] M WHERE M.[MESA] = C.[Cartão]) AS [GuidVenda]
 FROM [Cartoes Gerados] C
 WHERE (@CriterioBusca = 'Nº Cartão' AND ((ISNULL(@Parcial, 0) = 0 AND C.[Cartão] = CONVERT(decimal(18,4), @DigiteAqui)) OR (@Parcial = 1 AND CONVERT(varchar(30), CONVERT(bigint, C.[Cartão])) LIKE @DigiteAqui)))
    OR (@CriterioBusca = 'Nome' AND C.[Nome Cliente] LIKE @DigiteAqui)

@@ -11452,8 +11452,11 @@ INSERT INTO [G-ECF Pagamentos] ([Nsu], [Dinheiro], [Cheque], [Cartao], [Ticket],
 VALUES (@Nsu, @vlrDinheiro, @vlrCheque, @vlrCartao, @vlrTicket, @vlrContraVale, @vlrAssinada, @vlrCortesia, @vlrAcrescimoDesconto, @Acrescimo, @CPF, @Tela, @Mesa, @TextoPromocional, @Cliente, @Endereco, @vlrContraValeRetorno, @TextoGerencial, CAST(NULLIF(@NumeroInicio, '') AS int), CAST(NULLIF(@NumeroFim, '') AS int), @PorSerial, @vlrConsumacao, @vlrTaxaEntrega, @ValorTotalConta, @Cidade, @nomeSetorVenda, @TaxaServico, @GuidVenda, @AcrescimoFracionado, @UsarPontosFidelidade, @ValorSubTotalConta)
 GO
 CREATE PROCEDURE [Gera_Cartoes_Encerra_Pedido]
+@Terminal int = NULL
 AS
-SELECT * FROM [pedido]
+-- the order of the entrance tickets the terminal sold on the cards it generated is ended (as MovimentaçãoEncerraPedido ends a table's)
+UPDATE [Movimentação] SET [Encerrado] = 1
+WHERE [Terminal] = @Terminal AND ISNULL([Encerrado], 0) = 0 AND [MESA] IN (SELECT [Cartão] FROM [Cartoes Gerados])
 GO
 CREATE PROCEDURE [getCombos]
 @NumeroLoja int = NULL
