@@ -4,7 +4,8 @@ Imports Xunit
 ''' <summary>
 ''' Consumption cards: a range generated with its entrance ticket (a blocked card of the range
 ''' left out) and found at the door; a signed tab paid from the customer's credit, given back when
-''' its receipt is deleted. Each test seeds and removes its own rows.
+''' its receipt is deleted; a consigned item's return entered and undone. Each test seeds and
+''' removes its own rows.
 ''' </summary>
 Public Class CartoesConsumoTests
     Implements IDisposable
@@ -33,7 +34,9 @@ Public Class CartoesConsumoTests
                           "DELETE FROM [Cartões Bloqueados] WHERE [Cartão] = " & CartaoBloqueado & "; " &
                           "DELETE FROM [Movimentação] WHERE [MESA] BETWEEN " & CartaoInicial & " AND " & CartaoFinal & "; " &
                           "DELETE FROM [Estoque] WHERE [Código Produto] = " & Ingresso & "; " &
-                          "DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = " & Cliente)
+                          "DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = " & Cliente & "; " &
+                          "DELETE FROM [pedido_item] WHERE [ID_PEDIDO] IN (SELECT [ID_PEDIDO] FROM [pedido] WHERE [ID_CLIENTE] = " & Cliente & " AND [ID_LOJA] = 1) AND [ID_LOJA] = 1; " &
+                          "DELETE FROM [pedido] WHERE [ID_CLIENTE] = " & Cliente & " AND [ID_LOJA] = 1")
     End Sub
 
     ' J-054: cards 99261 to 99263 generated for men with an entrance ticket, 99262 being blocked: the
@@ -118,6 +121,37 @@ Public Class CartoesConsumoTests
         lista.Items.Clear()
         Assert.True(FuncoesDados.SelecionaListaPenduras(Config.ConexaoDados, lista, CStr(Cliente), "1"))
         Assert.Equal(0, lista.Items.Count)
+    End Sub
+
+    ' a consigned item (3 units) of an invoiced order: the return screen lists it; 2 units entered as
+    ' returned are saved on the item at once; leaving the screen undoes the entry
+    <Fact>
+    Public Sub RetornoConsignadoGravadoEDesfeito()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+                          "VALUES (" & Ingresso & ", 'TESTE CONSIGNADO', 15, 1, 0, 'F', 0, 0, 100, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+        Dim pedido = CInt(Ambiente.Consulta("EXEC [PEDIDO_INSERT] @ID_LOJA = 1, @ID_CLIENTE = " & Cliente & ", @STATUS = 0, @OPERADOR = 'TESTE'").Rows(0)("ID_PEDIDO"))
+        Ambiente.Consulta("EXEC [PEDIDO_ITEM_INSERT] @ID_PEDIDO = " & pedido & ", @ID_LOJA = 1, @ID_PRODUTO = " & Ingresso & ", @QUANTIDADE = 3, @OPERADOR = 'TESTE', @ID_TIPO_NOTA = 3")
+        ' invoiced, with its return date
+        Ambiente.Consulta("UPDATE [pedido] SET [STATUS] = 2, [CONSIGNADO] = '0', [DT_RETORNO_PREVISTO] = GETDATE() WHERE [ID_PEDIDO] = " & pedido & " AND [ID_LOJA] = 1")
+        Dim itens As Integer = -1
+        Dim gravada As Object = Nothing
+        Dim mensagens = Tela.Abre(Of FRM_Retorno_Consignado)(Sub() Call (New FRM_Retorno_Consignado).ShowDialog(),
+            Sub(t)
+                t.GetType().GetMethod("PesquisaPedido", Flags).Invoke(t, {pedido})
+                Dim lista = CType(Membro(t, "lstProduto"), ListView)
+                itens = lista.Items.Count
+                If itens <> 1 Then Return
+                lista.Items(0).Selected = True
+                t.GetType().GetMethod("lstProduto_DoubleClick", Flags).Invoke(t, {lista, EventArgs.Empty})
+                CType(Membro(t, "txtQuantidadeRetornada"), Control).Text = "2"
+                t.GetType().GetMethod("TrataRetorno", Flags).Invoke(t, Nothing)
+                gravada = Ambiente.Consulta("SELECT [QTDE_RETORNADA] FROM [pedido_item] WHERE [ID_PEDIDO] = " & pedido & " AND [ID_LOJA] = 1").Rows(0)(0)
+                ' the way out, whose confirmation cancels the entries
+                t.GetType().GetMethod("CloseFRM", Flags).Invoke(t, Nothing)
+            End Sub)
+        Assert.True(itens = 1, String.Join(" / ", mensagens))
+        Assert.Equal(2D, CDec(gravada))
+        Assert.True(IsDBNull(Ambiente.Consulta("SELECT [QTDE_RETORNADA] FROM [pedido_item] WHERE [ID_PEDIDO] = " & pedido & " AND [ID_LOJA] = 1").Rows(0)(0)), String.Join(" / ", mensagens))
     End Sub
 
 End Class
