@@ -440,6 +440,7 @@ CREATE TABLE [Caixa] (
 )
 GO
 CREATE TABLE [Caixa Local] (
+[Último Apagado] bit NULL DEFAULT 0,
 [Nº Cupom] int NULL,
 [tipo pagamento] varchar(100) NULL,
 [Loja] int NULL,
@@ -2218,6 +2219,8 @@ CREATE TABLE [Contas Canceladas Local] (
 )
 GO
 CREATE TABLE [Contas Fechadas] (
+[Serie Nota Fiscal] varchar(100) NULL,
+[Subserie Nota Fiscal] varchar(100) NULL,
 [Nº Cupom] int NULL,
 [ValorDescontoCombo] decimal(18,4) NULL,
 [Mesa] int NULL,
@@ -2590,8 +2593,9 @@ CREATE TABLE [Divide Cupom CPF CNPJ] (
 )
 GO
 CREATE TABLE [ECF Aliquotas] (
+[INDICE] int NULL,
 [VALOR] decimal(18,4) NULL,
-[TIPO] int NULL
+[TIPO] varchar(1) NULL
 )
 GO
 CREATE TABLE [ECF Item Log] (
@@ -2622,14 +2626,8 @@ CREATE TABLE [ECF Item Log] (
 [COFINS_TIPO_CALCULO] decimal(18,4) NULL,
 [Nº ECF] int NULL,
 [Nº Caixa] int NULL,
-[INICIANDO] varchar(100) NULL,
-[TRANSAÇÃO] varchar(100) NULL,
-[INCLUINDO] varchar(100) NULL,
-[O] varchar(100) NULL,
 [VALOR] decimal(18,4) NULL,
-[DO] varchar(100) NULL,
 [ACRESCIMO] decimal(18,4) NULL,
-[ITEM] int NULL,
 [DESCONTO] decimal(18,4) NULL,
 [CST] varchar(100) NULL,
 [Nome Item] varchar(100) NULL,
@@ -2666,21 +2664,9 @@ CREATE TABLE [ECF Item Log Local] (
 [CCF] int NULL,
 [Nº ECF] int NULL,
 [Nº Caixa] int NULL,
-[INICIANDO] varchar(100) NULL,
-[TRANSAÇÃO] varchar(100) NULL,
-[INCLUINDO] varchar(100) NULL,
-[O] varchar(100) NULL,
 [VALOR] decimal(18,4) NULL,
-[DO] varchar(100) NULL,
 [ACRESCIMO] decimal(18,4) NULL,
-[ITEM] int NULL,
 [DESCONTO] decimal(18,4) NULL,
-[DESFAZENDO] varchar(100) NULL,
-[QUE] varchar(100) NULL,
-[FOI] varchar(100) NULL,
-[REALIZADO] varchar(100) NULL,
-[ANTERIORMENTE] varchar(100) NULL,
-[CURSOR_OBJECTS] varchar(100) NULL,
 [CST] varchar(100) NULL,
 [Nome Item] varchar(100) NULL,
 [Unidade] varchar(100) NULL,
@@ -2744,21 +2730,6 @@ CREATE TABLE [ECF Log] (
 [Nº ECF] int NULL,
 [Suprimento] bit NULL DEFAULT 0,
 [Acrescimo Subtotal] decimal(18,4) NULL,
-[ALTERANDO] varchar(100) NULL,
-[O] varchar(100) NULL,
-[Nº] varchar(100) NULL,
-[SERIE] varchar(50) NULL,
-[DO] varchar(100) NULL,
-[ECF] varchar(100) NULL,
-[ITEM] int NULL,
-[PARA] varchar(100) NULL,
-[NÃO] varchar(100) NULL,
-[CONSTAR] varchar(100) NULL,
-[NO] varchar(100) NULL,
-[SPED] varchar(100) NULL,
-[ESTE] varchar(100) NULL,
-[INICIANDO] varchar(100) NULL,
-[TRANSAÇÃO] varchar(100) NULL,
 [SUBTOTAL DOCUMENTO] decimal(18,4) NULL,
 [DESCONTO SUBTOTAL] decimal(18,4) NULL,
 [CPF/CNPJ] varchar(20) NULL,
@@ -2837,21 +2808,6 @@ CREATE TABLE [ECF Log Local] (
 [Nº ECF] int NULL,
 [Suprimento] bit NULL DEFAULT 0,
 [Acrescimo Subtotal] decimal(18,4) NULL,
-[ALTERANDO] varchar(100) NULL,
-[O] varchar(100) NULL,
-[Nº] varchar(100) NULL,
-[SERIE] varchar(50) NULL,
-[DO] varchar(100) NULL,
-[ECF] varchar(100) NULL,
-[ITEM] int NULL,
-[PARA] varchar(100) NULL,
-[NÃO] varchar(100) NULL,
-[CONSTAR] varchar(100) NULL,
-[NO] varchar(100) NULL,
-[SPED] varchar(100) NULL,
-[ESTE] varchar(100) NULL,
-[INICIANDO] varchar(100) NULL,
-[TRANSAÇÃO] varchar(100) NULL,
 [SUBTOTAL DOCUMENTO] decimal(18,4) NULL,
 [DESCONTO SUBTOTAL] decimal(18,4) NULL,
 [Data/Hora Emissao] datetime NULL,
@@ -3610,6 +3566,8 @@ CREATE TABLE [Funcionarios Cadastro Telas] (
 )
 GO
 CREATE TABLE [G-ECF Ativo] (
+[Data Movimento] datetime NULL,
+[Nome PC] varchar(100) NULL,
 [Loja] int NULL
 )
 GO
@@ -3635,7 +3593,7 @@ CREATE TABLE [G-ECF Comandos] (
 )
 GO
 CREATE TABLE [G-ECF Configurações] (
-[Porta ECF] int NULL DEFAULT 0,
+[Porta ECF] varchar(100) NULL DEFAULT 0,
 [Série Ecf] varchar(100) NULL,
 [CNPJ_ECF] varchar(20) NULL,
 [Modelo ECF] varchar(100) NULL,
@@ -4491,6 +4449,9 @@ CREATE TABLE [Motivos Pontos Franquia] (
 )
 GO
 CREATE TABLE [Movimentação] (
+[NFCe] bit NULL DEFAULT 0,
+[SAT] bit NULL DEFAULT 0,
+[chaveCFe] varchar(255) NULL,
 [MESA] int NULL,
 [Nome Cliente] varchar(100) NULL,
 [Nº Cupom Entrega] int NULL,
@@ -10015,8 +9976,10 @@ AS
 DELETE FROM [ECFs em Uso] WHERE [Nome Caixa] = @Nome_Caixa
 GO
 CREATE PROCEDURE [ECFs_em_Uso_Select]
+@Nome_Caixa varchar(255) = NULL
 AS
-SELECT * FROM [ECFs em Uso]
+-- the day this PC's ECF is in use for
+SELECT * FROM [ECFs em Uso] WHERE [Nome Caixa] = @Nome_Caixa
 GO
 CREATE PROCEDURE [ECFs_Insert]
 @Numero_ECF int = NULL,
@@ -15696,7 +15659,7 @@ AS
 -- NULL when the printer lacks the rate or the product is unknown
 SELECT CASE WHEN E.[Tributo] IN ('F', 'I', 'N') THEN 0
             ELSE (SELECT TOP 1 A.[VALOR] FROM [ECF Aliquotas] A
-                  WHERE A.[VALOR] = E.[Imposto] AND ((E.[Tributo] = 'S' AND A.[TIPO] = 1) OR (ISNULL(E.[Tributo], 'T') <> 'S' AND ISNULL(A.[TIPO], 0) = 0))) END AS [totalizador],
+                  WHERE A.[VALOR] = E.[Imposto] AND ((E.[Tributo] = 'S' AND A.[TIPO] = 'S') OR (ISNULL(E.[Tributo], 'T') <> 'S' AND ISNULL(A.[TIPO], 'T') <> 'S'))) END AS [totalizador],
        E.[Tributo], E.[Imposto]
 FROM (SELECT 1 AS [um]) U
 LEFT JOIN [Estoque] E ON E.[Código Produto] = @CodigoProduto AND E.[Loja] = @Loja
