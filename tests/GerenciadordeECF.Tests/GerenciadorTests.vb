@@ -77,4 +77,90 @@ Public Class GerenciadorTests
                               "DELETE FROM [G-ECF Comandos] WHERE [Nsu] = " & nsu & "; DELETE FROM [G-ECF Pagamentos] WHERE [Nsu] = " & nsu & "; DELETE FROM [G-ECF Dados] WHERE [Nsu] = " & nsu & "; DELETE FROM [GECFCartoes] WHERE [NSU] = " & nsu)
         End Try
     End Sub
+
+    ' J-044-2: the settings screen saves the printer's model, port and serial and the drawer's model
+    ' (GECF_Update_Configuracao, the question answered Yes), and the manager reads them back
+    <Fact>
+    Public Sub ConfiguracaoGravadaERelida()
+        Dim cls = CType(Modulo.GetField("ComCLS").GetValue(Nothing), ClassesMisterChefNet.ClasseFuncoesGerais)
+        Assert.True(cls.ConfiguracaoMrCHEF(True, False))
+        Dim anterior = Ambiente.Consulta("SELECT [Modelo ECF], [Porta ECF], [Série Ecf], [Modelo Gaveta] FROM [G-ECF Configurações]").Rows(0)
+        Dim tela As New Gerenciador_de_ECF.FRM_Configuracao
+        Try
+            Dim chama = Function(nome As String) GetType(Gerenciador_de_ECF.FRM_Configuracao).GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, Nothing)
+            Assert.True(CBool(chama("abre")))
+            Dim campo = Function(nome As String) CType(GetType(Gerenciador_de_ECF.FRM_Configuracao).GetField("_" & nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tela), Control)
+            campo("cbModeloECF").Text = "BEMATECH MP4200"
+            campo("cbPortaECF").Text = "COM3"
+            campo("txtSerieECF").Text = "5432100987"
+            campo("cbModeloGaveta").Text = "BEMATECH"
+            Dim gravou As Boolean
+            Dim mensagens = Respondendo(Sub() gravou = CBool(chama("atualiza")))
+            Assert.True(gravou, String.Join(" / ", mensagens))
+            Assert.Contains(mensagens, Function(m) m.Contains("Gravar as configura"))
+            Assert.True(CBool(Modulo.GetMethod("retornoConfig").Invoke(Nothing, Nothing)))
+            Assert.Equal({"BEMATECH MP4200", "COM3", "5432100987", "BEMATECH"},
+                         {"configModelo", "configPorta", "configSerie", "configGaveta"}.Select(Function(n) CStr(Modulo.GetField(n).GetValue(Nothing)).Trim()).ToArray())
+        Finally
+            tela.Dispose()
+            Ambiente.Consulta("UPDATE [G-ECF Configurações] SET [Modelo ECF] = " & Texto(anterior(0)) & ", [Porta ECF] = " & Texto(anterior(1)) & ", [Série Ecf] = " & Texto(anterior(2)) & ", [Modelo Gaveta] = " & Texto(anterior(3)))
+        End Try
+    End Sub
+
+    ' the COO the G-ECF printed a receipt under goes back to the till's sale (EcfBLL.AtualizarCoo:
+    ' GECF_COO_Update on the receipt's payments and fiscal log) and, for a delivery, onto the
+    ' order's items with the printer's serial and number (Entrega_Fiscal_Insert_COO)
+    <Fact>
+    Public Sub CooDoCupomImpressoVoltaAVendaEAEntrega()
+        Dim cls = CType(Modulo.GetField("ComCLS").GetValue(Nothing), ClassesMisterChefNet.ClasseFuncoesGerais)
+        Assert.True(cls.ConfiguracaoMrCHEF(True, False))
+        ClassesMisterChefNet.Configuracoes.Config.Config_Perifericos_Numero_ECF = "002"
+        Ambiente.Consulta("DELETE FROM [Caixa Local] WHERE [Nº Cupom] = 70442; DELETE FROM [ECF Log Local] WHERE [num_cupom] = '70442'; DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = 70443; " &
+                          "INSERT INTO [Caixa Local] ([Nº Cupom], [valor total]) VALUES (70442, 13); INSERT INTO [ECF Log Local] ([num_cupom], [Total Documento]) VALUES ('70442', 13); " &
+                          "INSERT INTO [Movimentação] ([Mesa], [Nº Cupom Entrega], [Nome Produto], [Quantidade]) VALUES (-7045, 70443, 'PIZZA', 1)")
+        Try
+            Dim dal As New DAL.EcfLogDAL(cls)
+            Assert.True(dal.FinalizaCoo(70442, 4567, "BE0910", ClassesMisterChefNet.Configuracoes.Config.ConexaoDados))
+            Assert.Equal(4567, CInt(Ambiente.Consulta("SELECT [coo] FROM [Caixa Local] WHERE [Nº Cupom] = 70442").Rows(0)(0)))
+            Dim log = Ambiente.Consulta("SELECT [coo], [Nº Serie ECF], [Nº ECF] FROM [ECF Log Local] WHERE [num_cupom] = '70442'").Rows(0)
+            Assert.Equal({"4567", "BE0910", "2"}, {CStr(log(0)), CStr(log(1)), CStr(log(2))})
+
+            Assert.True(dal.EntregaFiscalInsertCOO(70443, 4568, "BE0910", ClassesMisterChefNet.Configuracoes.Config.ConexaoDados))
+            Dim item = Ambiente.Consulta("SELECT [COO], [Serie Fiscal], [ECF], [Impresso Fiscal] FROM [Movimentação] WHERE [Nº Cupom Entrega] = 70443").Rows(0)
+            Assert.Equal({"4568", "BE0910", "002"}, {CStr(item(0)), CStr(item(1)), CStr(item(2))})
+            Assert.False(CBool(item(3)))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Caixa Local] WHERE [Nº Cupom] = 70442; DELETE FROM [ECF Log Local] WHERE [num_cupom] = '70442'; DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = 70443")
+        End Try
+    End Sub
+
+    Private Shared Function Texto(ByVal valor As Object) As String
+        If IsDBNull(valor) Then Return "NULL"
+        Return "'" & CStr(valor).Replace("'", "''") & "'"
+    End Function
+
+    ''' <summary>Runs the job answering Yes to its questions and closing its notices; gives their texts.</summary>
+    Private Shared Function Respondendo(ByVal acao As Action) As List(Of String)
+        Dim textos As New List(Of String)
+        Dim relogio As New Timer With {.Interval = 100}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                         Dim todos = Controles(f).ToList()
+                                         textos.Add(String.Join(" ", todos.Select(Function(c) c.Text)) & String.Join("|", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
+                                         Dim sim = todos.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse {"Yes", "Sim"}.Contains(b.Text.Replace("&", "")))
+                                         If sim IsNot Nothing Then sim.PerformClick() Else f.Close()
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Try
+            acao()
+        Finally
+            relogio.Dispose()
+        End Try
+        Return textos
+    End Function
+
+    Private Shared Function Controles(ByVal pai As Control) As IEnumerable(Of Control)
+        Return pai.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controles(c)))
+    End Function
 End Class
