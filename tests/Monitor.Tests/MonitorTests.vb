@@ -155,6 +155,50 @@ Public Class MonitorTests
         End Try
     End Sub
 
+    ' J-064-3: in kitchen mode (INI [Monitor] SnackControl=1) the monitor sends each of the production point's
+    ' items to its kitchen's display (PSNCICZ4: product, note, quantity, the kitchen the point is
+    ' assigned to, the till, the order and the item's place) and takes it off the monitor
+    <Fact>
+    Public Sub CozinhaRecebeOsItensDoPedido()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 90641; INSERT INTO [Estoque] ([Código Produto], [Loja], [Subgrupo]) VALUES (90641, " & ClasseFuncoesGerais.ConfigLoja & ", 'LANCHES')")
+        Ambiente.Consulta("Execute Imprime_Monitor_Insert 90641, 'X-BURGUER', 2, 'SEM CEBOLA', 0, 0, '" & Ponto & "', 0, 12, 0, 0, 0, '', 0, 1, 'MESAS', 0, '" & Guid.NewGuid().ToString() & "'")
+        Dim linha = Ambiente.Consulta("SELECT [Contador Unico], [Nº Cupom] FROM [Monitor] WHERE [Local Impressão] = '" & Ponto & "'").Rows(0)
+        Dim contador = CInt(linha(0))
+        Ambiente.Consulta("DELETE FROM [Cozinha Itens] WHERE [Código Produto] = 90641")
+
+        Dim tela = CType(FormatterServices.GetUninitializedObject(GetType(Global.Monitor.FRM_Monitor)), Global.Monitor.FRM_Monitor)
+        GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(tela, Nothing)
+        For Each campo In GetType(Global.Monitor.FRM_Monitor).GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Where(Function(f) f.DeclaringType Is GetType(Global.Monitor.FRM_Monitor) AndAlso f.FieldType Is GetType(String))
+            If campo.GetValue(tela) Is Nothing Then campo.SetValue(tela, "")
+        Next
+        Chama(tela, "InitializeComponent")
+        ' the kitchen mode's settings: the production point and the kitchen it is assigned to
+        ' ([Monitor Local] PrimaryStation), as the monitor's start lists them
+        Dim tipo = GetType(Global.Monitor.FRM_Monitor)
+        tipo.GetField("cozinha").SetValue(tela, True)
+        tipo.GetField("kdsTempo").SetValue(tela, 5000)
+        tipo.GetField("local", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(tela, "'" & Ponto & "'")
+        tipo.GetField("locais", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(tela, New ArrayList From {Ponto})
+        tipo.GetField("cozinhas", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(tela, New ArrayList From {3})
+        Try
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() Chama(tela, "kdsCarrega"))
+            Assert.True(mensagens.Count = 0, String.Join(" / ", mensagens))
+            Dim item = Ambiente.Consulta("SELECT [Nome Produto], [Observação], [Quantidade], [Cozinha], [Origem], [Pedido], [Item], [Nº Cupom] FROM [Cozinha Itens] WHERE [Código Produto] = 90641").Rows.Cast(Of DataRow)().Single()
+            Assert.Equal("X-BURGUER", CStr(item(0)))
+            Assert.Equal("SEM CEBOLA", CStr(item(1)))
+            Assert.Equal(2.0, CDbl(item(2)))
+            Assert.Equal(3, CInt(item(3)))
+            Assert.StartsWith("CX", CStr(item(4)))
+            Assert.Equal(CInt(linha(1)), CInt(item(5)))
+            Assert.Equal(1, CInt(item(6)))
+            Assert.Equal(CInt(linha(1)), CInt(item(7)))
+            Assert.True(CBool(Ambiente.Consulta("SELECT [Apagado] FROM [Monitor] WHERE [Contador Unico] = " & contador).Rows(0)(0)))
+        Finally
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Cozinha Itens] WHERE [Código Produto] = 90641")
+        End Try
+    End Sub
+
     ' J-064-4: the operator's password: a wrong one is refused, the right one lets the operator in
     <Fact>
     Public Sub SenhaDoOperadorConfere()
