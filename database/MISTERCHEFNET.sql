@@ -15121,8 +15121,13 @@ GO
 CREATE PROCEDURE [Recebimento_Verifica_Conta_Fechada]
 @Mesa int = NULL
 AS
--- the closed bill of a table, if it has one (its coupon and the people it was split for)
-SELECT [Mesa], [Nº Cupom], [Nº Pessoas], [Data/Hora Fechamento], [Operador] FROM [Contas Fechadas] WHERE [Mesa] = @Mesa
+-- the closed bill of a table, if it has one (its coupon and the people it was split for), with the
+-- ECF, CER and COO of the table's bill conference (Conta_Update_COO_CER's ECF_CER_COO key on its items)
+SELECT C.[Mesa], C.[Nº Cupom], C.[Nº Pessoas], C.[Data/Hora Fechamento], C.[Operador],
+       SUBSTRING(K.[Chave], 10, 6) AS [COO], SUBSTRING(K.[Chave], 5, 4) AS [CER], SUBSTRING(K.[Chave], 1, 3) AS [Nº ECF]
+FROM [Contas Fechadas] C
+LEFT JOIN (SELECT MAX([Conferencia_Conta_ECF_CER_COO]) AS [Chave] FROM [Movimentação] WHERE [Mesa] = @Mesa) K ON 1 = 1
+WHERE C.[Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Regiao_Cadastro_Inserir]
 @NomeRegiao varchar(100) = NULL,

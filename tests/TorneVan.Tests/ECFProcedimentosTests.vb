@@ -54,4 +54,23 @@ Public Class ECFProcedimentosTests
         End Try
     End Sub
 
+    ' the numbers of a table's bill conference printed on the ECF (AtualizaCOOCERConta's save,
+    ' ContaUpdateCOOCER) come back with the table's closed bill when it is received (NumeroContaLocaliza)
+    <Fact>
+    Public Sub ConferenciaDeMesaVoltaComAContaFechada()
+        Dim cls As New ClasseFuncoesGerais
+        Assert.True(cls.ConfiguracaoMrCHEF(True, False))
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = 9263; DELETE FROM [Contas Fechadas] WHERE [Mesa] = 9263; " &
+                          "INSERT INTO [Movimentação] ([Mesa], [Nome Produto], [Quantidade], [Preço]) VALUES (9263, 'CHOPP', 2, 8); " &
+                          "INSERT INTO [Contas Fechadas] ([Mesa], [Nº Cupom], [Nº Pessoas]) VALUES (9263, 926301, 2)")
+        Try
+            Assert.True(cls.ContaUpdateCOOCER(Config.ConexaoDados, False, "9263", "001234", "0036", "002"))
+            Config.NumeroConta_COO = "" : Config.NumeroConta_CER = "" : Config.NumeroConta_ECF = ""
+            Assert.Empty(Ambiente.FechandoMensagens(Sub() Assert.True(cls.NumeroContaLocaliza("Mesa", Config.ConexaoDados, "9263", "2", "0", False, "ADMINISTRADOR", "", False, True, "", "1", "SP", True, False, False, ""))))
+            Assert.Equal({"926301", "001234", "0036", "002"}, {Config.CupomPgto, Config.NumeroConta_COO, Config.NumeroConta_CER, Config.NumeroConta_ECF})
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = 9263; DELETE FROM [Contas Fechadas] WHERE [Mesa] = 9263")
+        End Try
+    End Sub
+
 End Class
