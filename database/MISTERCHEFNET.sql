@@ -11837,12 +11837,16 @@ AS
 INSERT INTO [Modelo_Loja] ([Operador]) VALUES (@Operador)
 GO
 CREATE PROCEDURE [Modelo_Loja_Seleciona_Modelo]
+@Codigo varchar(50) = NULL
 AS
-SELECT * FROM [Modelo_Loja]
+-- the stores of the model (the register refuses to delete a model in use)
+SELECT * FROM [Lojas] WHERE [ID_MODELOLOJA] = @Codigo
 GO
 CREATE PROCEDURE [Modelo_Loja_Seleciona_NOME]
+@Nome varchar(255) = NULL
 AS
-SELECT * FROM [Modelo_Loja]
+-- the models already registered under the name (the register refuses a second one)
+SELECT * FROM [Modelo_Loja] WHERE [MODELOLOJA] = @Nome
 GO
 CREATE PROCEDURE [Modelo_Loja_Seleciona_Registro]
 @Codigo int = NULL

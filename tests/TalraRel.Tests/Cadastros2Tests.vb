@@ -1,0 +1,147 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The registers of the Cadastros ▸ Lojas menu and the cash book's payment methods (J-054-22..24,
+''' 44), each opened as its menu item opens it, behind the licence check, on rows the test seeds.
+''' </summary>
+Public Class Cadastros2Tests
+    Implements IDisposable
+
+    Public Sub New()
+        Tela.Retaguarda()
+        Limpa()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Tela.Fim()
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Area_Loja] WHERE [NOME_AREA] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Modelo_Loja] WHERE [MODELOLOJA] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Formas de Pagamento] WHERE [Nome Forma Pagamento] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Tickets] WHERE [Nome Ticket] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Nome Conta] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Pontos Franquia] WHERE [Nome Motivo] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Motivos Pontos Franquia] WHERE [Nome Motivo] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [TIPONF_CFOP] WHERE [CodigoTipoNota] = 99127")
+        Ambiente.Consulta("DELETE FROM [TipoNota] WHERE [Codigo] = 99127")
+    End Sub
+
+    ''' <summary>A key pressed in a field of the screen, through the screen's own KeyDown handler.</summary>
+    Friend Shared Sub Tecla(ByVal t As Form, ByVal manipulador As String, ByVal campo As String, ByVal tecla As Keys)
+        t.GetType().GetMethod(manipulador, Tela.Flags).Invoke(t, {Tela.Membro(t, campo), New KeyEventArgs(tecla)})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function SemErro(ByVal mensagens As List(Of String)) As Boolean
+        Return Not mensagens.Any(Function(m) m.Contains("inválid") OrElse m.Contains("Comando") OrElse m.Contains("Erro") OrElse m.Contains("negado"))
+    End Function
+
+    ' J-054-23 Cadastros ▸ Lojas ▸ Áreas: a new store area is saved with its description; a second
+    ' one under the same name is refused with the screen's message
+    <Fact>
+    Public Sub AreaNovaGravadaSemRepetirNome()
+        Dim nova = Sub(t As FRM_Cadastro_Area_Loja)
+                       If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                       CType(Tela.Membro(t, "txtNome"), Control).Text = "TESTE I27 AREA"
+                       CType(Tela.Membro(t, "txtDesc"), Control).Text = "SHOPPING"
+                       Tela.Clica(t, "btnMenuNovo")
+                   End Sub
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Area_Loja)(Sub() FuncoesDados.TelaCadastroAreaLoja(False, False), nova)
+        Assert.True(SemErro(mensagens), String.Join(" / ", mensagens))
+        Assert.Equal("SHOPPING", CStr(Ambiente.Consulta("SELECT [Desc_Area] FROM [Area_Loja] WHERE [NOME_AREA] = 'TESTE I27 AREA'").Rows(0)(0)))
+        Dim repetida = Tela.Abre(Of FRM_Cadastro_Area_Loja)(Sub() FuncoesDados.TelaCadastroAreaLoja(False, False), nova)
+        Assert.Contains("Já existe uma região cadastrada com esse nome!", repetida)
+        Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [Area_Loja] WHERE [NOME_AREA] = 'TESTE I27 AREA'").Rows.Count)
+    End Sub
+
+    ' J-054-23 Cadastros ▸ Lojas ▸ Modelos: a new store model is saved and shows in the list
+    <Fact>
+    Public Sub ModeloLojaNovoGravado()
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Modelo_Loja)(
+            Sub() FuncoesDados.TelaCadastroModeloLoja(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "BbMenuNovo")
+                CType(Tela.Membro(t, "txtNome"), Control).Text = "TESTE I27 MODELO"
+                CType(Tela.Membro(t, "txtDesc"), Control).Text = "QUIOSQUE"
+                Tela.Clica(t, "BbMenuNovo")
+                Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Assert.Contains("TESTE I27 MODELO", Enumerable.Range(0, grade.DataRowCount).Select(Function(i) Convert.ToString(grade.GetRowCellValue(i, "MODELOLOJA"))))
+            End Sub)
+        Assert.True(SemErro(mensagens), String.Join(" / ", mensagens))
+        Assert.Equal("QUIOSQUE", CStr(Ambiente.Consulta("SELECT [Descricao] FROM [Modelo_Loja] WHERE [MODELOLOJA] = 'TESTE I27 MODELO'").Rows(0)(0)))
+    End Sub
+
+    ' J-054-22 Cadastros ▸ Lojas ▸ Lançamento de Pontos: the store and the reason typed by code
+    ' (Enter) bring their names and points, and the posting is saved
+    <Fact>
+    Public Sub PontosLancadosParaLoja()
+        Ambiente.Consulta("INSERT INTO [Motivos Pontos Franquia] ([Código Motivo], [Nome Motivo], [Quantidade Ponto]) VALUES (99127, 'TESTE I27 META', 25)")
+        Dim mensagens = Tela.Abre(Of FRM_Lancamento_Pontos_Franquia)(
+            Sub() FuncoesDados.TelaLancamentoPontosFranquias(False, False),
+            Sub(t)
+                CType(Tela.Membro(t, "txtCodigoLoja"), Control).Text = "1"
+                Tecla(t, "txtCodigoLoja_KeyDown", "txtCodigoLoja", Keys.Enter)
+                CType(Tela.Membro(t, "txtData"), Control).Text = Today.ToString("dd/MM/yyyy")
+                CType(Tela.Membro(t, "txtCodigoMotivo"), Control).Text = "99127"
+                Tecla(t, "txtCodigoMotivo_KeyDown", "txtCodigoMotivo", Keys.Enter)
+                Assert.Equal(25D, Convert.ToDecimal(CType(Tela.Membro(t, "txtQtdePontos"), Control).Text))
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(SemErro(mensagens), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [Código Loja], [Quantidade Ponto], [Data Pontuação] FROM [Pontos Franquia] WHERE [Nome Motivo] = 'TESTE I27 META'")
+        Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal(25D, CDec(linha.Rows(0)("Quantidade Ponto")))
+        Assert.Equal(Today, CDate(linha.Rows(0)("Data Pontuação")).Date)
+    End Sub
+
+    ' J-054-44 Livro Caixa ▸ Formas de Pagamento: a store's ticket becomes a payment method with
+    ' its deposit account and accounts plan
+    <Fact>
+    Public Sub FormaPagamentoNovaGravada()
+        Ambiente.Consulta("INSERT INTO [Tickets] ([Código Ticket], [Nome Ticket], [Loja]) VALUES (99127, 'TESTE I27 VALE', 1)")
+        Ambiente.Consulta("INSERT INTO [Contas Financeiras] ([Código Conta], [Nome Conta], [Loja]) VALUES (99127, 'TESTE I27 BANCO', 1)")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Livro_Caixa_Formas_Pgto)(
+            Sub() FuncoesDados.TelaCadastroFormasPagto(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                Dim pagamento = CType(Tela.Membro(t, "cbPagamento"), ComboBox)
+                pagamento.SelectedIndex = pagamento.FindStringExact("TESTE I27 VALE")
+                CType(Tela.Membro(t, "cbContaDeposito"), ComboBox).SelectedValue = 99127
+                CType(Tela.Membro(t, "txtPlanoContas1"), Control).Text = "RECEITAS"
+                CType(Tela.Membro(t, "txtPlanoContas2"), Control).Text = "VALES"
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(SemErro(mensagens), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [Conta p/ Depósito], [Plano de Contas 2], [Loja] FROM [Formas de Pagamento] WHERE [Nome Forma Pagamento] = 'TESTE I27 VALE'")
+        Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal(99127, CInt(linha.Rows(0)(0)))
+        Assert.Equal("VALES", CStr(linha.Rows(0)(1)))
+    End Sub
+
+    ' J-054-42 Cadastros ▸ Tipo de Nota - Configurações: a note type gets its operation nature and
+    ' taxed flag, saved in [TIPONF_CFOP]
+    <Fact>
+    Public Sub TipoNotaConfiguracaoGravada()
+        Ambiente.Consulta("INSERT INTO [TipoNota] ([Codigo], [Descricao], [Saida]) VALUES (99127, 'TESTE I27 REMESSA', 1)")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Tipo_Nota_CFOP)(
+            Sub() FuncoesDados.TelaCadastroTipoNotaCFOP(False, False),
+            Sub(t)
+                Dim tipos = CType(Tela.Membro(t, "cBoxTipoNota"), ComboBox)
+                tipos.SelectedIndex = Enumerable.Range(0, tipos.Items.Count).First(Function(i) Convert.ToString(Tela.Membro(tipos.Items(i), "DisplayMember")) = "99127 - TESTE I27 REMESSA")
+                Application.DoEvents()
+                CType(Tela.Membro(t, "chkTributado"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "txtNaturezaOp"), Control).Text = "REMESSA PARA CONSERTO"
+                Tela.Clica(t, "btnMenuGravar")
+            End Sub)
+        Assert.True(SemErro(mensagens) AndAlso mensagens.Contains("Salvo com sucesso!"), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [NATUREZA_OPERACAO], [Tributado] FROM [TIPONF_CFOP] WHERE [CodigoTipoNota] = 99127")
+        Assert.Equal("REMESSA PARA CONSERTO", CStr(linha.Rows(0)(0)))
+        Assert.True(CBool(linha.Rows(0)(1)))
+    End Sub
+
+End Class
