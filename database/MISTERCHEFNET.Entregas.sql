@@ -263,7 +263,16 @@ GO
 CREATE TABLE [Fidelidade Local] (
 [Nº Fechamento] int NULL,
 [Nº Caixa] int NULL,
-[Gravar em moviment] bit NULL DEFAULT 0
+[Gravar em moviment] bit NULL DEFAULT 0,
+[Data Operação] datetime NULL,
+[Data Caixa] datetime NULL,
+[Loja] int NULL,
+[Valor] decimal(18,4) NULL,
+[Desconto] decimal(18,4) NULL,
+[Cartão] float NULL,
+[Nº Cupom] int NULL,
+[Código Cliente] varchar(20) NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [ComissoesCanceladas Local] (
