@@ -113,9 +113,10 @@ CREATE PROCEDURE [Funcionarios_Inserir_Registro]
 @TodasLojas bit = NULL,
 @PermiteSangria int = NULL
 AS
--- the master user of a store; [Funcionários] keeps no company, e-mail, commission date or
--- screen settings, which the master user leaves blank (@Apelido .. @Contato, @DataPagtoComissao,
--- @EnviarEmail .. @Visualizacao, @FormaDigitacao .. @SenhaMateria, @TodasLojas, @PermiteSangria)
+-- the master user of a store; [Funcionários] keeps no nickname, company, fax, e-mail, contact,
+-- commission date or screen settings, which the master user leaves blank: unused @Apelido
+-- @Empresa @CNPJ @Fax @Email @Contato @DataPagtoComissao @EnviarEmail @EmailAutorizacao
+-- @Visualizacao @FormaDigitacao @SenhaMateria @TodasLojas @PermiteSangria
 INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Endereço], [Cidade], [Estado], [CEP], [Telefone], [Observação],
   [Senha], [Cargo], [Loja], [Habilitado], [Operador], [Data Admissão], [Data Atualização])
 VALUES (@Codigo, @Nome, @Endereco, @Cidade, @Estado, @CEP, @Telefone, @Observacao,
