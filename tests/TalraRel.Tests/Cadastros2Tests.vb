@@ -3,8 +3,10 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The registers of the Cadastros ▸ Lojas menu and the cash book's payment methods (J-054-22..24,
-''' 44), each opened as its menu item opens it, behind the licence check, on rows the test seeds.
+''' The registers of the Cadastros ▸ Lojas menu, the note types' configuration, the cash book's
+''' payment methods and the product registers not in ProdutosTests (J-054-22..24, 32, 35, 42..44),
+''' each opened as its menu item (or the screen that starts it) opens it, behind the licence check,
+''' on rows the test seeds.
 ''' </summary>
 Public Class Cadastros2Tests
     Implements IDisposable
@@ -29,6 +31,9 @@ Public Class Cadastros2Tests
         Ambiente.Consulta("DELETE FROM [Motivos Pontos Franquia] WHERE [Nome Motivo] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [TIPONF_CFOP] WHERE [CodigoTipoNota] = 99127")
         Ambiente.Consulta("DELETE FROM [TipoNota] WHERE [Codigo] = 99127")
+        Ambiente.Consulta("DELETE FROM [PRODUTO_NUMIDENT] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
+        Ambiente.Consulta("DELETE FROM [ProdutoHappyHour] WHERE [CodProdutoPai] BETWEEN 99127101 AND 99127109")
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
     End Sub
 
     ''' <summary>A key pressed in a field of the screen, through the screen's own KeyDown handler.</summary>
@@ -142,6 +147,65 @@ Public Class Cadastros2Tests
         Dim linha = Ambiente.Consulta("SELECT [NATUREZA_OPERACAO], [Tributado] FROM [TIPONF_CFOP] WHERE [CodigoTipoNota] = 99127")
         Assert.Equal("REMESSA PARA CONSERTO", CStr(linha.Rows(0)(0)))
         Assert.True(CBool(linha.Rows(0)(1)))
+    End Sub
+
+    ''' <summary>A product of store 1 the test seeds.</summary>
+    Private Shared Sub Produto(ByVal codigo As Long, ByVal nome As String, ByVal preco As String, Optional ByVal identificado As Boolean = False)
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Grupo], [Subgrupo], [Unidade], [Preço Venda], [Loja], [PERMITE_NUMIDENTIFICACAO]) " &
+                          "VALUES (" & codigo & ", '" & nome & "', 'TESTE I27 GRUPO', 'TESTE I27 SUBGRUPO', 'UN', " & preco & ", 1, " & If(identificado, 1, 0) & ")")
+    End Sub
+
+    ' J-054-35 Produtos ▸ Identificadores: a product that takes identifiers (typed by code, Enter)
+    ' gets a unit's identifier; the same identifier again is refused with the screen's message
+    <Fact>
+    Public Sub IdentificadorIncluidoSemRepetir()
+        Produto(99127101, "TESTE I27 BARRIL", "100", True)
+        Dim inclui = Sub(t As FRM_Identificadores)
+                         CType(Tela.Membro(t, "txtCodProd"), Control).Text = "99127101"
+                         Tecla(t, "txtCodProd_KeyDown", "txtCodProd", Keys.Enter)
+                         Assert.Equal("TESTE I27 BARRIL", CType(Tela.Membro(t, "txtNmProd"), Control).Text)
+                         CType(Tela.Membro(t, "txtCodIdentificador"), Control).Text = "501"
+                         CType(Tela.Membro(t, "btnAcao"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                         Application.DoEvents()
+                     End Sub
+        Dim abre = Sub()
+                       Dim identificadores As New FRM_Identificadores()
+                       identificadores.FormChamada = "FRM_Abertura_Principal"
+                       identificadores.ShowDialog()
+                   End Sub
+        Dim mensagens = Tela.Abre(Of FRM_Identificadores)(abre, inclui)
+        Assert.Empty(mensagens)
+        Dim linha = Ambiente.Consulta("SELECT [COD_STATUS], [Loja] FROM [PRODUTO_NUMIDENT] WHERE [Código Produto] = 99127101 AND [COD_IDENT] = 501")
+        Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal(0, CInt(linha.Rows(0)("COD_STATUS")))
+        Dim repetido = Tela.Abre(Of FRM_Identificadores)(abre, inclui)
+        Assert.Equal({"Código informado já existente para o produto especificado!"}, repetido)
+        Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [PRODUTO_NUMIDENT] WHERE [Código Produto] = 99127101").Rows.Count)
+    End Sub
+
+    ' J-054-43 Happy Hour (from the product screen): a product of the menu is sold at a discount
+    ' on Fridays from 18:00 to 20:00 with the parent product
+    <Fact>
+    Public Sub HappyHourGravado()
+        Produto(99127102, "TESTE I27 CHOPP", "10")
+        Produto(99127103, "TESTE I27 CHOPP HH", "10")
+        Dim mensagens = Tela.Abre(Of FRM_HappyHour)(
+            Sub() FuncoesDados.TelaCadastroHappyHour("99127102"),
+            Sub(t)
+                Assert.Equal("TESTE I27 CHOPP", CType(Tela.Membro(t, "txtNomeProdutoPai"), Control).Text)
+                CType(Tela.Membro(t, "txtCodigoProduto"), Control).Text = "99127103"
+                Tecla(t, "txtCodigoProduto_KeyDown", "txtCodigoProduto", Keys.Enter)
+                CType(Tela.Membro(t, "txtDataInicio"), Control).Text = Today.ToString("dd/MM/yyyy")
+                CType(Tela.Membro(t, "txtDataFim"), Control).Text = Today.AddDays(30).ToString("dd/MM/yyyy")
+                CType(Tela.Membro(t, "txtHoraInicio"), Control).Text = "18:00"
+                CType(Tela.Membro(t, "txtHoraFim"), Control).Text = "20:00"
+                Tela.Membro(t, "ckbSexta").Checked = True
+                CType(Tela.Membro(t, "txtPrecoDesconto"), Control).Text = "2,50"
+                Tela.Clica(t, "btnMenuInserirFicha")
+            End Sub)
+        Assert.True(mensagens.SequenceEqual({"Deseja cadastrar mais fichas?"}), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT * FROM [ProdutoHappyHour] WHERE [CodProdutoPai] = 99127102 AND [CodLoja] = 1")
+        Assert.Equal(1, linha.Rows.Count)
     End Sub
 
 End Class
