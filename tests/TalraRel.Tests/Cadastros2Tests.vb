@@ -33,6 +33,8 @@ Public Class Cadastros2Tests
         Ambiente.Consulta("DELETE FROM [TipoNota] WHERE [Codigo] = 99127")
         Ambiente.Consulta("DELETE FROM [PRODUTO_NUMIDENT] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ProdutoHappyHour] WHERE [CodProdutoPai] BETWEEN 99127101 AND 99127109")
+        Ambiente.Consulta("DELETE FROM [Composições] WHERE [Código Composto] BETWEEN 99127101 AND 99127109")
+        Ambiente.Consulta("DELETE FROM [Modo Preparo] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
     End Sub
 
@@ -206,6 +208,34 @@ Public Class Cadastros2Tests
         Assert.True(mensagens.SequenceEqual({"Deseja cadastrar mais fichas?"}), String.Join(" / ", mensagens))
         Dim linha = Ambiente.Consulta("SELECT * FROM [ProdutoHappyHour] WHERE [CodProdutoPai] = 99127102 AND [CodLoja] = 1")
         Assert.Equal(1, linha.Rows.Count)
+    End Sub
+
+    ' J-054-32 Produtos ▸ Composições: a composite product typed by code gets an ingredient with its
+    ' quantity (Enter) and its preparation method (Gravar)
+    <Fact>
+    Public Sub ComposicaoComModoPreparoGravada()
+        Produto(99127104, "TESTE I27 CAIPIRINHA", "15")
+        Ambiente.Consulta("UPDATE [Estoque] SET [Produto Composto] = 1 WHERE [Código Produto] = 99127104")
+        Produto(99127105, "TESTE I27 LIMAO", "1")
+        Dim mensagens = Tela.Abre(Of FRM_Composicoes)(
+            Sub() FuncoesDados.TelaCadastroComposicoes(False, False),
+            Sub(t)
+                CType(Tela.Membro(t, "txtCodigoComposto"), Control).Text = "99127104"
+                Tecla(t, "txtCodigoComposto_KeyDown", "txtCodigoComposto", Keys.Enter)
+                Assert.Equal("TESTE I27 CAIPIRINHA", CType(Tela.Membro(t, "txtNomeComposto"), Control).Text)
+                CType(Tela.Membro(t, "txtCodigoProduto"), Control).Text = "99127105"
+                Tecla(t, "txtCodigoProduto_KeyDown", "txtCodigoProduto", Keys.Enter)
+                CType(Tela.Membro(t, "txtQuantidadeProduto"), Control).Text = "0,500"
+                Tecla(t, "txtQuantidadeProduto_KeyDown", "txtQuantidadeProduto", Keys.Enter)
+                CType(Tela.Membro(t, "txtReceita"), Control).Text = "MACERAR O LIMAO"
+                CType(Tela.Membro(t, "btnGravar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Application.DoEvents()
+            End Sub)
+        Assert.True(SemErro(mensagens) AndAlso mensagens.Contains("Modo de preparo gravado !"), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [Código Produto], [Quantidade] FROM [Composições] WHERE [Código Composto] = 99127104 AND [Loja] = 1")
+        Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal(0.5D, CDec(linha.Rows(0)("Quantidade")))
+        Assert.Equal("MACERAR O LIMAO", CStr(Ambiente.Consulta("SELECT [Modo Preparo] FROM [Modo Preparo] WHERE [Código Produto] = 99127104 AND [Loja] = 1").Rows(0)(0)))
     End Sub
 
 End Class
