@@ -79,10 +79,19 @@ CREATE PROCEDURE [MIX_MODELO_LOJA_Alterar]
 @COD_CENTRAL int = NULL,
 @COD_MODELO_ANTERIOR varchar(50) = NULL
 AS
--- the store already holds its new model; its mix (kept by the central store) moves from the previous model to it
-UPDATE [MIX_MODELO_LOJA] SET [CODIGO_MODELO] = (SELECT [ID_MODELOLOJA] FROM [Lojas] WHERE [Código Loja] = @COD_LOJA), [DT_ULTIMA_ATUALIZACAO] = GETDATE()
-WHERE [Código Loja] = @COD_CENTRAL AND [CODIGO_MODELO] = @COD_MODELO_ANTERIOR
-  AND [ID_MIX] = (SELECT [ID_MIX] FROM [Lojas] WHERE [Código Loja] = @COD_LOJA)
+-- the store already holds its new model; a store that sold its previous model's mix keeps it as
+-- its own mix (the central store's products of it), to be adjusted for the new model
+DECLARE @Mix int
+SELECT @Mix = [ID_MIX] FROM [Lojas] WHERE [Código Loja] = @COD_LOJA
+IF NOT EXISTS (SELECT 1 FROM [MIX_MODELO_LOJA] WHERE [ID_MIX] = @Mix AND [Código Loja] = @COD_LOJA)
+BEGIN
+    IF @Mix IS NULL SELECT @Mix = ISNULL(MAX([ID_MIX]), 0) + 1 FROM [MIX_MODELO_LOJA]
+    INSERT INTO [MIX_MODELO_LOJA] ([ID_MIX], [Código Loja], [GRUPO], [SUBGRUPO], [Código Produto], [DT_ULTIMA_ATUALIZACAO], [Marcar])
+    SELECT @Mix, @COD_LOJA, m.[GRUPO], m.[SUBGRUPO], m.[Código Produto], GETDATE(), 1
+    FROM [MIX_MODELO_LOJA] m INNER JOIN [Estoque] e ON e.[Código Produto] = m.[Código Produto] AND e.[Loja] = @COD_CENTRAL
+    WHERE m.[Código Loja] IS NULL AND m.[CODIGO_MODELO] = @COD_MODELO_ANTERIOR
+    UPDATE [Lojas] SET [ID_MIX] = @Mix WHERE [Código Loja] = @COD_LOJA
+END
 GO
 CREATE PROCEDURE [Funcionarios_Inserir_Registro]
 @Codigo int = NULL,
