@@ -13162,8 +13162,9 @@ CREATE PROCEDURE [Produto_Seleciona_Dados]
 @arzCodigo decimal(18,4) = NULL,
 @Loja int = NULL
 AS
--- with the happy hour's "one product only" flag of the product as a parent (the happy hour screen reads it)
-SELECT E.*, (SELECT TOP 1 H.[SomenteUmProduto] FROM [ProdutoHappyHour] H WHERE H.[CodProdutoPai] = E.[Código Produto] AND H.[CodLoja] = E.[Loja]) AS [somenteumproduto]
+-- with the scale flag under the name the sale reads, and the happy hour's "one product only" flag
+-- of the product as a parent (the happy hour screen reads it)
+SELECT E.*, E.[Pesável] AS [Pesavel], (SELECT TOP 1 H.[SomenteUmProduto] FROM [ProdutoHappyHour] H WHERE H.[CodProdutoPai] = E.[Código Produto] AND H.[CodLoja] = E.[Loja]) AS [somenteumproduto]
 FROM [Estoque] E WHERE E.[Código Produto] = @arzCodigo AND (@Loja IS NULL OR E.[Loja] = @Loja)
 GO
 CREATE PROCEDURE [Produto_Seleciona_Dados_Venda]

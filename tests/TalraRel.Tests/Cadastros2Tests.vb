@@ -33,6 +33,8 @@ Public Class Cadastros2Tests
         Ambiente.Consulta("DELETE FROM [TipoNota] WHERE [Codigo] = 99127")
         Ambiente.Consulta("DELETE FROM [PRODUTO_NUMIDENT] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ProdutoHappyHour] WHERE [CodProdutoPai] BETWEEN 99127101 AND 99127109")
+        Ambiente.Consulta("DELETE FROM [MIX_MODELO_LOJA] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
+        Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Composições] WHERE [Código Composto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [Modo Preparo] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
@@ -236,6 +238,47 @@ Public Class Cadastros2Tests
         Assert.Equal(1, linha.Rows.Count)
         Assert.Equal(0.5D, CDec(linha.Rows(0)("Quantidade")))
         Assert.Equal("MACERAR O LIMAO", CStr(Ambiente.Consulta("SELECT [Modo Preparo] FROM [Modo Preparo] WHERE [Código Produto] = 99127104 AND [Loja] = 1").Rows(0)(0)))
+    End Sub
+
+    ''' <summary>
+    ''' Picks the row of a list screen (FRM_Lista_de_Itens_Cadastrados, which TelaEscolheItem shows
+    ''' modal) whose column holds the text, as a double click on it does, once the screen is up.
+    ''' </summary>
+    Private Shared Sub EscolheNaLista(ByVal coluna As String, ByVal texto As String)
+        Dim relogio As New Timer With {.Interval = 200}
+        AddHandler relogio.Tick, Sub()
+                                     Dim lista = Application.OpenForms.OfType(Of FRM_Lista_de_Itens_Cadastrados)().FirstOrDefault(Function(f) f.Visible)
+                                     If lista Is Nothing Then Return
+                                     relogio.Stop()
+                                     relogio.Dispose()
+                                     Dim grade = CType(Tela.Membro(lista, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                                     grade.FocusedRowHandle = Enumerable.Range(0, grade.DataRowCount).FirstOrDefault(Function(i) grade.GetRowCellDisplayText(i, coluna) = texto)
+                                     lista.GetType().GetMethod("SelecionaLinhaGrid", Tela.Flags).Invoke(lista, Nothing)
+                                 End Sub
+        relogio.Start()
+    End Sub
+
+    ' J-054-24 Cadastros ▸ Lojas ▸ Mix ▸ Modelos: a group picked from the list joins the store
+    ' model's mix with its products
+    <Fact>
+    Public Sub MixDoModeloRecebeGrupo()
+        Produto(99127106, "TESTE I27 SUCO", "5")
+        Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Descrição], [Grupo], [Loja]) VALUES ('TESTE I27 GRUPO', 'GRUPO', 1)")
+        Ambiente.Consulta("INSERT INTO [Modelo_Loja] ([Id_ModeloLoja], [Codigo], [MODELOLOJA], [Descricao]) VALUES ('99127', 99127, 'TESTE I27 MIX', 'MODELO DO TESTE')")
+        Dim mensagens = Tela.Abre(Of FRM_MIX_MODELO)(
+            Sub() FuncoesDados.TelaCadastroMixModelo(False, False),
+            Sub(t)
+                Dim modelos = CType(Tela.Membro(t, "cbModelos"), ComboBox)
+                modelos.SelectedValue = "99127"
+                EscolheNaLista("Grupo", "TESTE I27 GRUPO")
+                Tela.Clica(t, "BbMenuAddGrupo")
+                Dim grade = CType(Tela.Membro(t, "grdMixModelo"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Assert.Contains("TESTE I27 SUCO", Enumerable.Range(0, grade.DataRowCount).Select(Function(i) Convert.ToString(grade.GetRowCellValue(i, "Nome Produto"))))
+            End Sub)
+        Assert.Empty(mensagens)
+        Dim linha = Ambiente.Consulta("SELECT [GRUPO], [ID_MIX] FROM [MIX_MODELO_LOJA] WHERE [CODIGO_MODELO] = '99127' AND [Código Produto] = 99127106")
+        Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal("TESTE I27 GRUPO", CStr(linha.Rows(0)("GRUPO")))
     End Sub
 
 End Class
