@@ -33,6 +33,9 @@ Public Class Cadastros2Tests
         Ambiente.Consulta("DELETE FROM [TipoNota] WHERE [Codigo] = 99127")
         Ambiente.Consulta("DELETE FROM [PRODUTO_NUMIDENT] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ProdutoHappyHour] WHERE [CodProdutoPai] BETWEEN 99127101 AND 99127109")
+        Ambiente.Consulta("DELETE FROM [ComboEstoque] WHERE [CodigoEstoque] BETWEEN 99127101 AND 99127109")
+        Ambiente.Consulta("DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] IN (SELECT [codigo] FROM [Combo] WHERE [Descricao] LIKE 'TESTE I27%')")
+        Ambiente.Consulta("DELETE FROM [Combo] WHERE [Descricao] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [MIX_MODELO_LOJA] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Composições] WHERE [Código Composto] BETWEEN 99127101 AND 99127109")
@@ -279,6 +282,31 @@ Public Class Cadastros2Tests
         Dim linha = Ambiente.Consulta("SELECT [GRUPO], [ID_MIX] FROM [MIX_MODELO_LOJA] WHERE [CODIGO_MODELO] = '99127' AND [Código Produto] = 99127106")
         Assert.Equal(1, linha.Rows.Count)
         Assert.Equal("TESTE I27 GRUPO", CStr(linha.Rows(0)("GRUPO")))
+    End Sub
+
+    ' J-054-29 Produtos ▸ Combo: a combo with its discount and a subgroup of two items (all of its
+    ' products) is saved in the store
+    <Fact>
+    Public Sub ComboComSubgrupoGravado()
+        Produto(99127107, "TESTE I27 REFRI", "6")
+        Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Descrição], [Grupo], [Loja]) VALUES ('TESTE I27 SUBGRUPO', 'SUBGRUPO', 1)")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Combo)(
+            Sub() FuncoesDados.TelaCadastroCombo(),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtDescricao"), Control).Text = "TESTE I27 COMBO"
+                CType(Tela.Membro(t, "txtValorDesconto"), Control).Text = "3,00"
+                CType(Tela.Membro(t, "txtSubgrupo"), Control).Text = "TESTE I27 SUBGRUPO"
+                CType(Tela.Membro(t, "txtQtdItens"), Control).Text = "2"
+                Tela.Membro(t, "btGravarSubGrupo").PerformClick()
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(SemErro(mensagens), String.Join(" / ", mensagens))
+        Dim combo = Ambiente.Consulta("SELECT [codigo], [ValorDesconto] FROM [Combo] WHERE [Descricao] = 'TESTE I27 COMBO' AND [Código Loja] = 1")
+        Assert.Equal(3D, CDec(combo.Rows(0)("ValorDesconto")))
+        Dim codigo = CInt(combo.Rows(0)("codigo"))
+        Assert.Equal(2D, CDec(Ambiente.Consulta("SELECT [QuantidadeItens] FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = " & codigo & " AND [CODIGOLOJA] = 1").Rows(0)(0)))
+        Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [ComboEstoque] WHERE [CODIGOCOMBO] = " & codigo & " AND [CODIGOLOJA] = 1 AND [CodigoEstoque] = 99127107").Rows.Count)
     End Sub
 
 End Class
