@@ -6479,13 +6479,18 @@ CREATE PROCEDURE [Adicional_Insert]
 @Operador varchar(255) = NULL,
 @Atualiza_Data datetime = NULL
 AS
-INSERT INTO [Adicional] ([Código Produto], [Codigo Especial], [Loja], [Operador], [Atualiza Data]) VALUES (@Código_Produto, @Codigo_Especial, @Loja, @Operador, @Atualiza_Data)
+-- an add-on of a product, in the table the add-ons' screen deletes from
+INSERT INTO [Adicionais] ([Código Produto], [Código Adicional], [Loja], [Operador], [Data Atualização]) VALUES (@Código_Produto, @Codigo_Especial, @Loja, @Operador, @Atualiza_Data)
 GO
 CREATE PROCEDURE [Adicional_Select]
 @Codigo_Composto int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Adicional] WHERE (@Codigo_Composto IS NULL OR [Codigo Composto] = @Codigo_Composto) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the product's add-ons with the menu data the screen's list shows
+SELECT A.[Código Adicional], E.[Nome Produto], E.[Grupo], E.[Subgrupo], E.[Preço Venda], E.[Unidade], E.[Não Exibir no Cardápio]
+FROM [Adicionais] A LEFT JOIN [Estoque] E ON E.[Código Produto] = A.[Código Adicional] AND E.[Loja] = A.[Loja]
+WHERE A.[Código Produto] = @Codigo_Composto AND A.[Loja] = @Loja
+ORDER BY E.[Nome Produto]
 GO
 CREATE PROCEDURE [Area_Loja_Carrega_Grade]
 AS

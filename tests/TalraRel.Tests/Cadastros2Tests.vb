@@ -33,6 +33,7 @@ Public Class Cadastros2Tests
         Ambiente.Consulta("DELETE FROM [TipoNota] WHERE [Codigo] = 99127")
         Ambiente.Consulta("DELETE FROM [PRODUTO_NUMIDENT] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ProdutoHappyHour] WHERE [CodProdutoPai] BETWEEN 99127101 AND 99127109")
+        Ambiente.Consulta("DELETE FROM [Adicionais] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ComboEstoque] WHERE [CodigoEstoque] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] IN (SELECT [codigo] FROM [Combo] WHERE [Descricao] LIKE 'TESTE I27%')")
         Ambiente.Consulta("DELETE FROM [Combo] WHERE [Descricao] LIKE 'TESTE I27%'")
@@ -307,6 +308,28 @@ Public Class Cadastros2Tests
         Dim codigo = CInt(combo.Rows(0)("codigo"))
         Assert.Equal(2D, CDec(Ambiente.Consulta("SELECT [QuantidadeItens] FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] = " & codigo & " AND [CODIGOLOJA] = 1").Rows(0)(0)))
         Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [ComboEstoque] WHERE [CODIGOCOMBO] = " & codigo & " AND [CODIGOLOJA] = 1 AND [CodigoEstoque] = 99127107").Rows.Count)
+    End Sub
+
+    ' J-054-30 Produtos ▸ Produtos Especiais: a product typed by code gets an add-on (its code, then
+    ' Enter on its name), which shows in its list
+    <Fact>
+    Public Sub AdicionalGravado()
+        Produto(99127108, "TESTE I27 PIZZA", "40")
+        Produto(99127109, "TESTE I27 BORDA", "8")
+        Dim mensagens = Tela.Abre(Of FRM_Adicional)(
+            Sub() FuncoesDados.TelaCadastroEspecial(0),
+            Sub(t)
+                CType(Tela.Membro(t, "txtCodigoComposto"), Control).Text = "99127108"
+                Tecla(t, "txtCodigoComposto_KeyDown", "txtCodigoComposto", Keys.Enter)
+                CType(Tela.Membro(t, "txtCodigoProduto"), Control).Text = "99127109"
+                Tecla(t, "txtCodigoProduto_KeyDown", "txtCodigoProduto", Keys.Enter)
+                Assert.Equal("TESTE I27 BORDA", CType(Tela.Membro(t, "txtNomeProduto"), Control).Text)
+                Tecla(t, "txtNomeProduto_KeyDown", "txtNomeProduto", Keys.Enter)
+                Dim grade = CType(Tela.Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Assert.Contains("TESTE I27 BORDA", Enumerable.Range(0, grade.DataRowCount).Select(Function(i) grade.GetRowCellDisplayText(i, "Nome Produto")))
+            End Sub)
+        Assert.True(SemErro(mensagens), String.Join(" / ", mensagens))
+        Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [Adicionais] WHERE [Código Produto] = 99127108 AND [Código Adicional] = 99127109 AND [Loja] = 1").Rows.Count)
     End Sub
 
 End Class
