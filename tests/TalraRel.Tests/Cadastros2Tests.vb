@@ -4,7 +4,7 @@ Imports Xunit
 
 ''' <summary>
 ''' The registers of the Cadastros ▸ Lojas menu, the note types' configuration, the cash book's
-''' payment methods and the product registers not in ProdutosTests (J-054-22..24, 32, 35, 42..44),
+''' payment methods and the product registers not in ProdutosTests (J-054-22..24, 29..32, 35, 42..44),
 ''' each opened as its menu item (or the screen that starts it) opens it, behind the licence check,
 ''' on rows the test seeds.
 ''' </summary>
@@ -330,6 +330,26 @@ Public Class Cadastros2Tests
             End Sub)
         Assert.True(SemErro(mensagens), String.Join(" / ", mensagens))
         Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [Adicionais] WHERE [Código Produto] = 99127108 AND [Código Adicional] = 99127109 AND [Loja] = 1").Rows.Count)
+    End Sub
+
+    ' J-054-31 Produtos ▸ Ordenação de Produtos: a subgroup's products are put in alphabetical order
+    ' of their touch-screen texts (the screen's "ordem alfabética", answered Yes)
+    <Fact>
+    Public Sub OrdenacaoAlfabeticaDoSubgrupo()
+        Produto(99127101, "TESTE I27 B", "1")
+        Produto(99127102, "TESTE I27 A", "1")
+        Ambiente.Consulta("UPDATE [Estoque] SET [Texto Botão Touch] = [Nome Produto], [Não exibir no cardápio] = 0, [Ordem Touch] = NULL WHERE [Código Produto] IN (99127101, 99127102)")
+        Tela.Respostas.Add("Tem certeza que deseja ordenar alfabeticamente", 0)
+        Dim mensagens = Tela.Abre(Of Frm_Ordenacao_Produtos_Toch)(
+            Sub() FuncoesDados.TelaOrdenacaoProdutos(False, False),
+            Sub(t)
+                CType(Tela.Membro(t, "txtSubgrupoSelect"), Control).Text = "TESTE I27 SUBGRUPO"
+                CType(Tela.Membro(t, "btnOrdemAlfabetica"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Application.DoEvents()
+            End Sub)
+        Assert.Contains("Subgrupo (TESTE I27 SUBGRUPO) alterado com sucesso !", mensagens)
+        Dim ordem = Ambiente.Consulta("SELECT [Nome Produto] FROM [Estoque] WHERE [Código Produto] IN (99127101, 99127102) AND [Loja] = 1 ORDER BY [Ordem Touch]")
+        Assert.Equal({"TESTE I27 A", "TESTE I27 B"}, ordem.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
     End Sub
 
 End Class

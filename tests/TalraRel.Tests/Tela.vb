@@ -35,6 +35,9 @@ Public Module Tela
         Licenca_Office = False
     End Sub
 
+    ''' <summary>Boxes answered otherwise than with their default button: the start of their text and the button (0 the first, Yes / OK). Cleared after each Abre.</summary>
+    Public ReadOnly Respostas As New Dictionary(Of String, Integer)
+
     Public Function Abre(Of T As Form)(ByVal abrir As Action, ByVal passos As Action(Of T)) As List(Of String)
         Dim mensagens As New List(Of String)
         Dim conduzida As Boolean = False
@@ -47,7 +50,11 @@ Public Module Tela
                                         ' the default button, as Enter answers it
                                         Dim botoes = CType(Membro(f, "buttons"), Button())
                                         Dim padrao = CInt(Membro(f, "msgbox_default")) \ 256
-                                        mensagens.Add(CStr(Membro(f, "msgbox_text")))
+                                        Dim texto = CStr(Membro(f, "msgbox_text"))
+                                        For Each resposta In Respostas.Where(Function(r) texto.StartsWith(r.Key))
+                                            padrao = resposta.Value
+                                        Next
+                                        mensagens.Add(texto)
                                         If botoes IsNot Nothing AndAlso padrao < botoes.Length AndAlso botoes(padrao) IsNot Nothing Then botoes(padrao).PerformClick() Else f.Close()
                                     Next
                                     ' a screen that hangs fails its test instead of the run
@@ -86,6 +93,7 @@ Public Module Tela
         Finally
             relogio.Dispose()
             caixas.Dispose()
+            Respostas.Clear()
             ' the openers leave the modal screen undisposed; it is disposed here, on this thread,
             ' and not by Mono's finalizer thread
             If aberta IsNot Nothing Then aberta.Dispose()
