@@ -4135,10 +4135,10 @@ CREATE TABLE [Mapa Resumo] (
 [Venda Bruta] varchar(100) NULL,
 [Data/Hora Instalacao SB] datetime NULL,
 [MF Adicional] varchar(100) NULL,
-[Tipo ECF] int NULL,
+[Tipo ECF] varchar(100) NULL,
 [Marca ECF] varchar(100) NULL,
 [Modelo ECF] varchar(100) NULL,
-[Versao do SB] int NULL,
+[Versao do SB] varchar(100) NULL,
 [Nº Ordem Usuario] int NULL,
 [Data/Hora Emissao Z] datetime NULL,
 [Totalizador Geral] decimal(18,4) NULL,
@@ -4237,10 +4237,10 @@ CREATE TABLE [Mapa Resumo Local] (
 [Venda Bruta] varchar(100) NULL,
 [Data/Hora Instalacao SB] datetime NULL,
 [MF Adicional] varchar(100) NULL,
-[Tipo ECF] int NULL,
+[Tipo ECF] varchar(100) NULL,
 [Marca ECF] varchar(100) NULL,
 [Modelo ECF] varchar(100) NULL,
-[Versao do SB] int NULL,
+[Versao do SB] varchar(100) NULL,
 [Nº Ordem Usuario] int NULL,
 [Data/Hora Emissao Z] datetime NULL,
 [Totalizador Geral] decimal(18,4) NULL,
@@ -12327,10 +12327,10 @@ CREATE PROCEDURE [Mapa_Resumo_Insert]
 @Data_Movimento datetime = NULL,
 @Nº_Serie_ECF varchar(100) = NULL,
 @MF_Adicional varchar(100) = NULL,
-@Tipo_ECF int = NULL,
+@Tipo_ECF varchar(100) = NULL,
 @Marca_ECF varchar(100) = NULL,
 @Modelo_ECF varchar(100) = NULL,
-@Versao_do_SB int = NULL,
+@Versao_do_SB varchar(100) = NULL,
 @Data_Hora_Instalacao_SB datetime = NULL,
 @Nº_ECF int = NULL,
 @Nº_Ordem_Usuario int = NULL,
@@ -12420,10 +12420,17 @@ CREATE PROCEDURE [Mapa_Resumo_Insert]
 @SAT bit = NULL
 AS
 -- unused: @Gravado_Operador (the local map of the Z has no column for who recorded it; [Manual] marks hand-entered ones)
--- unused: @Destino_Servidor (the server is the connection the caller opens)
 -- unused: @NFCe @SAT (the terminal's mode, kept in its settings, not in the map of the Z)
 INSERT INTO [Mapa Resumo Local] ([Data Movimento], [Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB], [Data/Hora Instalacao SB], [Nº ECF], [Nº Ordem Usuario], [CRZ], [COO], [CRO], [Data/Hora Emissao Z], [Venda Bruta], [Totalizador Geral], [Z Automatica], [TP 01], [TP 02], [TP 03], [TP 04], [TP 05], [TP 06], [TP 07], [TP 08], [TP 09], [TP 10], [TP 11], [TP 12], [TP 13], [TP 14], [TP 15], [TP 16], [Tipo TP 01], [Tipo TP 02], [Tipo TP 03], [Tipo TP 04], [Tipo TP 05], [Tipo TP 06], [Tipo TP 07], [Tipo TP 08], [Tipo TP 09], [Tipo TP 10], [Tipo TP 11], [Tipo TP 12], [Tipo TP 13], [Tipo TP 14], [Tipo TP 15], [Tipo TP 16], [Base Calculo TP 01], [Base Calculo TP 02], [Base Calculo TP 03], [Base Calculo TP 04], [Base Calculo TP 05], [Base Calculo TP 06], [Base Calculo TP 07], [Base Calculo TP 08], [Base Calculo TP 09], [Base Calculo TP 10], [Base Calculo TP 11], [Base Calculo TP 12], [Base Calculo TP 13], [Base Calculo TP 14], [Base Calculo TP 15], [Base Calculo TP 16], [Nº Caixa], [Nº Loja], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ISSQN], [Totalizador de Nao Incidencia de ISSQN], [Totalizador de Substituicao Tributaria de ISSQN], [Totalizador de Descontos em ICMS], [Totalizador de Descontos em ISSQN], [Totalizador de Acrescimos em ICMS], [Totalizador de Acrescimos em ISSQN], [Totalizador de Cancelamentos em ICMS], [Totalizador de Cancelamentos em ISSQN], [Totalizadores Parciais Nao Sujeitos ao ICMS], [Totalizador de Sangria], [Totalizador de Suprimento], [Totalizador de Cancelamentos de Nao Fiscais], [Totalizador de Descontos de Nao Fiscais], [Totalizador de Acrescimos de Nao Fiscais], [Incidencia Desconto ISSQN], [CNPJ], [IE], [Venda Líquida], [Gravar em Moviment], [Manual])
 VALUES (@Data_Movimento, @Nº_Serie_ECF, @MF_Adicional, @Tipo_ECF, @Marca_ECF, @Modelo_ECF, @Versao_do_SB, @Data_Hora_Instalacao_SB, @Nº_ECF, @Nº_Ordem_Usuario, @CRZ, @COO, @CRO, @Data_Hora_Emissao_Z, @Venda_Bruta, @Totalizador_Geral, @Z_Automatica, @TP_01, @TP_02, @TP_03, @TP_04, @TP_05, @TP_06, @TP_07, @TP_08, @TP_09, @TP_10, @TP_11, @TP_12, @TP_13, @TP_14, @TP_15, @TP_16, @Tipo_TP_01, @Tipo_TP_02, @Tipo_TP_03, @Tipo_TP_04, @Tipo_TP_05, @Tipo_TP_06, @Tipo_TP_07, @Tipo_TP_08, @Tipo_TP_09, @Tipo_TP_10, @Tipo_TP_11, @Tipo_TP_12, @Tipo_TP_13, @Tipo_TP_14, @Tipo_TP_15, @Tipo_TP_16, @Base_Calculo_TP_01, @Base_Calculo_TP_02, @Base_Calculo_TP_03, @Base_Calculo_TP_04, @Base_Calculo_TP_05, @Base_Calculo_TP_06, @Base_Calculo_TP_07, @Base_Calculo_TP_08, @Base_Calculo_TP_09, @Base_Calculo_TP_10, @Base_Calculo_TP_11, @Base_Calculo_TP_12, @Base_Calculo_TP_13, @Base_Calculo_TP_14, @Base_Calculo_TP_15, @Base_Calculo_TP_16, @Nº_Caixa, @Nº_Loja, @Totalizador_de_Insencao_de_ICMS, @Totalizador_de_Nao_Incidencia_de_ICMS, @Totalizador_de_Substituicao_Tributaria_de_ICMS, @Totalizador_de_Insencao_de_ISSQN, @Totalizador_de_Nao_Incidencia_de_ISSQN, @Totalizador_de_Substituicao_Tributaria_de_ISSQN, @Totalizador_de_Descontos_em_ICMS, @Totalizador_de_Descontos_em_ISSQN, @Totalizador_de_Acrescimos_em_ICMS, @Totalizador_de_Acrescimos_em_ISSQN, @Totalizador_de_Cancelamentos_em_ICMS, @Totalizador_de_Cancelamentos_em_ISSQN, @Totalizadores_Parciais_Nao_Sujeitos_ao_ICMS, @Totalizador_de_Sangria, @Totalizador_de_Suprimento, @Totalizador_de_Cancelamentos_de_Nao_Fiscais, @Totalizador_de_Descontos_de_Nao_Fiscais, @Totalizador_de_Acrescimos_de_Nao_Fiscais, @Incidencia_Desconto_ISSQN, @CNPJ, @IE, @Venda_Líquida, @Gravar_em_Moviment, 0)
+-- @Destino_Servidor 1 (a Z typed by hand in the back office): the map goes to the server's
+-- [Mapa Resumo] of the store at once, as a register's transfer of its local map does
+IF @Destino_Servidor = 1
+BEGIN
+    INSERT INTO [Mapa Resumo] ([Data Movimento], [Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB], [Data/Hora Instalacao SB], [Nº ECF], [Nº Ordem Usuario], [CRZ], [COO], [CRO], [Data/Hora Emissao Z], [Venda Bruta], [Totalizador Geral], [Z Automatica], [TP 01], [TP 02], [TP 03], [TP 04], [TP 05], [TP 06], [TP 07], [TP 08], [TP 09], [TP 10], [TP 11], [TP 12], [TP 13], [TP 14], [TP 15], [TP 16], [Tipo TP 01], [Tipo TP 02], [Tipo TP 03], [Tipo TP 04], [Tipo TP 05], [Tipo TP 06], [Tipo TP 07], [Tipo TP 08], [Tipo TP 09], [Tipo TP 10], [Tipo TP 11], [Tipo TP 12], [Tipo TP 13], [Tipo TP 14], [Tipo TP 15], [Tipo TP 16], [Base Calculo TP 01], [Base Calculo TP 02], [Base Calculo TP 03], [Base Calculo TP 04], [Base Calculo TP 05], [Base Calculo TP 06], [Base Calculo TP 07], [Base Calculo TP 08], [Base Calculo TP 09], [Base Calculo TP 10], [Base Calculo TP 11], [Base Calculo TP 12], [Base Calculo TP 13], [Base Calculo TP 14], [Base Calculo TP 15], [Base Calculo TP 16], [Nº Caixa], [Nº Loja], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ISSQN], [Totalizador de Nao Incidencia de ISSQN], [Totalizador de Substituicao Tributaria de ISSQN], [Totalizador de Descontos em ICMS], [Totalizador de Descontos em ISSQN], [Totalizador de Acrescimos em ICMS], [Totalizador de Acrescimos em ISSQN], [Totalizador de Cancelamentos em ICMS], [Totalizador de Cancelamentos em ISSQN], [Totalizadores Parciais Nao Sujeitos ao ICMS], [Totalizador de Sangria], [Totalizador de Suprimento], [Totalizador de Cancelamentos de Nao Fiscais], [Totalizador de Descontos de Nao Fiscais], [Totalizador de Acrescimos de Nao Fiscais], [Incidencia Desconto ISSQN], [CNPJ], [IE], [Venda Líquida], [Gravar em Moviment], [Manual], [Código Loja])
+    SELECT [Data Movimento], [Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB], [Data/Hora Instalacao SB], [Nº ECF], [Nº Ordem Usuario], [CRZ], [COO], [CRO], [Data/Hora Emissao Z], [Venda Bruta], [Totalizador Geral], [Z Automatica], [TP 01], [TP 02], [TP 03], [TP 04], [TP 05], [TP 06], [TP 07], [TP 08], [TP 09], [TP 10], [TP 11], [TP 12], [TP 13], [TP 14], [TP 15], [TP 16], [Tipo TP 01], [Tipo TP 02], [Tipo TP 03], [Tipo TP 04], [Tipo TP 05], [Tipo TP 06], [Tipo TP 07], [Tipo TP 08], [Tipo TP 09], [Tipo TP 10], [Tipo TP 11], [Tipo TP 12], [Tipo TP 13], [Tipo TP 14], [Tipo TP 15], [Tipo TP 16], [Base Calculo TP 01], [Base Calculo TP 02], [Base Calculo TP 03], [Base Calculo TP 04], [Base Calculo TP 05], [Base Calculo TP 06], [Base Calculo TP 07], [Base Calculo TP 08], [Base Calculo TP 09], [Base Calculo TP 10], [Base Calculo TP 11], [Base Calculo TP 12], [Base Calculo TP 13], [Base Calculo TP 14], [Base Calculo TP 15], [Base Calculo TP 16], [Nº Caixa], [Nº Loja], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ISSQN], [Totalizador de Nao Incidencia de ISSQN], [Totalizador de Substituicao Tributaria de ISSQN], [Totalizador de Descontos em ICMS], [Totalizador de Descontos em ISSQN], [Totalizador de Acrescimos em ICMS], [Totalizador de Acrescimos em ISSQN], [Totalizador de Cancelamentos em ICMS], [Totalizador de Cancelamentos em ISSQN], [Totalizadores Parciais Nao Sujeitos ao ICMS], [Totalizador de Sangria], [Totalizador de Suprimento], [Totalizador de Cancelamentos de Nao Fiscais], [Totalizador de Descontos de Nao Fiscais], [Totalizador de Acrescimos de Nao Fiscais], [Incidencia Desconto ISSQN], [CNPJ], [IE], [Venda Líquida], [Gravar em Moviment], [Manual], [Nº Loja] FROM [Mapa Resumo Local] WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [CRZ] = @CRZ
+    DELETE FROM [Mapa Resumo Local] WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [CRZ] = @CRZ
+END
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select]
 @Loja int = NULL
@@ -12443,10 +12450,10 @@ CREATE PROCEDURE [Mapa_Resumo_Update]
 @Data_Movimento datetime = NULL,
 @Nº_Serie_ECF varchar(100) = NULL,
 @MF_Adicional varchar(100) = NULL,
-@Tipo_ECF int = NULL,
+@Tipo_ECF varchar(100) = NULL,
 @Marca_ECF varchar(100) = NULL,
 @Modelo_ECF varchar(100) = NULL,
-@Versao_do_SB int = NULL,
+@Versao_do_SB varchar(100) = NULL,
 @Data_Hora_Instalacao_SB datetime = NULL,
 @Nº_ECF int = NULL,
 @Nº_Ordem_Usuario int = NULL,

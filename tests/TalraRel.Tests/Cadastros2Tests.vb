@@ -4,7 +4,8 @@ Imports Xunit
 
 ''' <summary>
 ''' The registers of the Cadastros ▸ Lojas menu, the note types' configuration, the cash book's
-''' payment methods and the product registers not in ProdutosTests (J-054-22..24, 29..32, 35, 42..44),
+''' payment methods, the manual Z reductions and the product registers not in ProdutosTests
+''' (J-054-15, 22..24, 29..32, 35, 42..44),
 ''' each opened as its menu item (or the screen that starts it) opens it, behind the licence check,
 ''' on rows the test seeds.
 ''' </summary>
@@ -33,6 +34,8 @@ Public Class Cadastros2Tests
         Ambiente.Consulta("DELETE FROM [TipoNota] WHERE [Codigo] = 99127")
         Ambiente.Consulta("DELETE FROM [PRODUTO_NUMIDENT] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ProdutoHappyHour] WHERE [CodProdutoPai] BETWEEN 99127101 AND 99127109")
+        Ambiente.Consulta("DELETE FROM [Mapa Resumo] WHERE [Nº Serie ECF] = 'TESTEI27ECF'")
+        Ambiente.Consulta("DELETE FROM [Mapa Resumo Local] WHERE [Nº Serie ECF] = 'TESTEI27ECF'")
         Ambiente.Consulta("DELETE FROM [Adicionais] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ComboEstoque] WHERE [CodigoEstoque] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] IN (SELECT [codigo] FROM [Combo] WHERE [Descricao] LIKE 'TESTE I27%')")
@@ -350,6 +353,31 @@ Public Class Cadastros2Tests
         Assert.Contains("Subgrupo (TESTE I27 SUBGRUPO) alterado com sucesso !", mensagens)
         Dim ordem = Ambiente.Consulta("SELECT [Nome Produto] FROM [Estoque] WHERE [Código Produto] IN (99127101, 99127102) AND [Loja] = 1 ORDER BY [Ordem Touch]")
         Assert.Equal({"TESTE I27 A", "TESTE I27 B"}, ordem.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+    End Sub
+
+    ' J-054-15 Cadastros ▸ Dados de Redução Z: a Z reduction typed by hand (its ECF, counters and
+    ' dates; the partial totals left blank become T) is saved in the store's map and shows in its list
+    <Fact>
+    Public Sub ReducaoZManualGravada()
+        Dim campos As New Dictionary(Of String, String) From {
+            {"txtDataMovimento", "01/12/2026"}, {"txtNumeroSerieECF", "TESTEI27ECF"}, {"txtNumeroECF", "1"}, {"txtCOO", "1500"},
+            {"txtCRO", "2"}, {"txtCRZ", "127"}, {"txtDataEmissaoZ", "01/12/2026"}, {"txtHoraEmissaoZ", "23:50"},
+            {"txtDataSoftwareBasico", "01/01/2020"}, {"txtHoraSoftwareBasico", "10:00"}, {"txtMarcaECF", "BEMATECH"},
+            {"txtModeloECF", "MP-4000 TH FI"}, {"txtNumeroCaixa", "1"}, {"txtNumeroOrdemUsuario", "1"}, {"txtTipoECF", "ECF-IF"},
+            {"txtVersaoSoftwareBasico", "01.00.01"}, {"txtVendaBruta", "1000,00"}, {"txtTotalizadorGeral", "50000,00"}, {"txtVendaLiquida", "1000,00"}}
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Ultima_Z)(
+            Sub() FuncoesDados.TelaCadastroReducaoZ(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "ComGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                For Each campo In campos
+                    CType(Tela.Membro(t, campo.Key), Control).Text = campo.Value
+                Next
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(SemErro(mensagens), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [CRZ], [COO] FROM [Mapa Resumo] WHERE [Nº Serie ECF] = 'TESTEI27ECF'")
+        Assert.True(linha.Rows.Count = 1, String.Join(" / ", mensagens))
+        Assert.Equal(1500, CInt(linha.Rows(0)("COO")))
     End Sub
 
 End Class
