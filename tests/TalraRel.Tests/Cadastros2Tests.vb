@@ -5,7 +5,7 @@ Imports Xunit
 ''' <summary>
 ''' The registers of the Cadastros ▸ Lojas menu, the note types' configuration, the cash book's
 ''' payment methods, the manual Z reductions and the product registers not in ProdutosTests
-''' (J-054-15, 22..24, 29..32, 35, 42..44),
+''' (J-054-15, 20, 22..24, 29..32, 35, 42..44),
 ''' each opened as its menu item (or the screen that starts it) opens it, behind the licence check,
 ''' on rows the test seeds.
 ''' </summary>
@@ -36,6 +36,7 @@ Public Class Cadastros2Tests
         Ambiente.Consulta("DELETE FROM [ProdutoHappyHour] WHERE [CodProdutoPai] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [Mapa Resumo] WHERE [Nº Serie ECF] = 'TESTEI27ECF'")
         Ambiente.Consulta("DELETE FROM [Mapa Resumo Local] WHERE [Nº Serie ECF] = 'TESTEI27ECF'")
+        Ambiente.Consulta("DELETE FROM [IntegracaoPedidosOnline] WHERE [NomeIntegracao] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Adicionais] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ComboEstoque] WHERE [CodigoEstoque] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] IN (SELECT [codigo] FROM [Combo] WHERE [Descricao] LIKE 'TESTE I27%')")
@@ -378,6 +379,36 @@ Public Class Cadastros2Tests
         Dim linha = Ambiente.Consulta("SELECT [CRZ], [COO] FROM [Mapa Resumo] WHERE [Nº Serie ECF] = 'TESTEI27ECF'")
         Assert.True(linha.Rows.Count = 1, String.Join(" / ", mensagens))
         Assert.Equal(1500, CInt(linha.Rows(0)("COO")))
+    End Sub
+
+    ' J-054-20 Cadastros ▸ Integração Pedidos Online: a new online-order channel of the store is
+    ' saved under its code with its accounts plan and the commission its bills to pay are made with
+    <Fact>
+    Public Sub IntegracaoPedidosOnlineGravada()
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Integracao_PedidosOnline)(
+            Sub() FuncoesDados.TelaCadastroIntegracaoPedidosOnline(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtCodigo"), Control).Text = "97"
+                CType(Tela.Membro(t, "txtNomeIntegracao"), Control).Text = "TESTE I27 DELIVERY"
+                CType(Tela.Membro(t, "txtPlano1"), Control).Text = "RECEITAS"
+                CType(Tela.Membro(t, "txtPlano2"), Control).Text = "APLICATIVOS"
+                CType(Tela.Membro(t, "chkGerarContasAPagar"), CheckBox).Checked = True
+                Dim tipo = CType(Tela.Membro(t, "cboTipoComissao"), ComboBox)
+                tipo.SelectedIndex = tipo.FindStringExact("PORCENTAGEM")
+                CType(Tela.Membro(t, "txtComissao"), Control).Text = "12,5"
+                For Each dia In {"cboDiaMesFechamentoFatura", "cboDiaMesVencimento"}
+                    Dim caixa = CType(Tela.Membro(t, dia), ComboBox)
+                    caixa.SelectedIndex = caixa.FindStringExact("10")
+                Next
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(SemErro(mensagens), String.Join(" / ", mensagens))
+        Dim linha = Ambiente.Consulta("SELECT [CodigoIntegracao], [Plano Contas 2], [Comissao], [DiaMesVencimento] FROM [IntegracaoPedidosOnline] WHERE [NomeIntegracao] = 'TESTE I27 DELIVERY'")
+        Assert.Equal(97, CInt(linha.Rows(0)("CodigoIntegracao")))
+        Assert.Equal(12.5D, CDec(linha.Rows(0)("Comissao")))
+        Assert.Equal(10, CInt(linha.Rows(0)("DiaMesVencimento")))
+        Assert.Equal("APLICATIVOS", CStr(linha.Rows(0)("Plano Contas 2")))
     End Sub
 
 End Class
