@@ -8091,7 +8091,14 @@ CREATE PROCEDURE [Composicao_Select]
 @Código_Composto int = NULL,
 @LOJA int = NULL
 AS
-SELECT * FROM [Composições] WHERE (@Código_Composto IS NULL OR [Código Composto] = @Código_Composto) AND (@LOJA IS NULL OR [LOJA] = @LOJA)
+-- the components of a composed product as its screens list and copy them: the component's code
+-- as [Código Produto], with its menu data, its purchase price and the cost of the quantity used
+SELECT C.[Código Composto], C.[Código Composição] AS [Código Produto], E.[Nome Produto], E.[Grupo], E.[Subgrupo], E.[Unidade],
+  E.[Preço Compra] AS [Preço], C.[Quantidade] * E.[Preço Compra] / ISNULL(NULLIF(E.[Dividido por], 0), 1) AS [Custo],
+  C.[Quantidade], ISNULL(C.[Exibir Venda], 0) AS [Exibir Venda], C.[LOJA]
+FROM [Composições] C LEFT JOIN [Estoque] E ON E.[Código Produto] = C.[Código Composição] AND E.[Loja] = C.[LOJA]
+WHERE C.[Código Composto] = @Código_Composto AND C.[LOJA] = @LOJA
+ORDER BY E.[Nome Produto]
 GO
 CREATE PROCEDURE [Composicoes_Almoxarifado_Limpa]
 AS

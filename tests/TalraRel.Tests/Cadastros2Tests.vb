@@ -5,7 +5,7 @@ Imports Xunit
 ''' <summary>
 ''' The registers of the Cadastros ▸ Lojas menu, the note types' configuration, the cash book's
 ''' payment methods, the manual Z reductions and the product registers not in ProdutosTests
-''' (J-054-15, 20, 22..24, 29..32, 35, 42..44),
+''' (J-054-15, 20, 22..24, 29..32, 35, 42..45),
 ''' each opened as its menu item (or the screen that starts it) opens it, behind the licence check,
 ''' on rows the test seeds.
 ''' </summary>
@@ -37,6 +37,8 @@ Public Class Cadastros2Tests
         Ambiente.Consulta("DELETE FROM [Mapa Resumo] WHERE [Nº Serie ECF] = 'TESTEI27ECF'")
         Ambiente.Consulta("DELETE FROM [Mapa Resumo Local] WHERE [Nº Serie ECF] = 'TESTEI27ECF'")
         Ambiente.Consulta("DELETE FROM [IntegracaoPedidosOnline] WHERE [NomeIntegracao] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [loja_usuario] WHERE [Loja] = 99127")
+        Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] = 99127")
         Ambiente.Consulta("DELETE FROM [Adicionais] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ComboEstoque] WHERE [CodigoEstoque] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] IN (SELECT [codigo] FROM [Combo] WHERE [Descricao] LIKE 'TESTE I27%')")
@@ -221,7 +223,7 @@ Public Class Cadastros2Tests
     End Sub
 
     ' J-054-32 Produtos ▸ Composições: a composite product typed by code gets an ingredient with its
-    ' quantity (Enter) and its preparation method (Gravar)
+    ' quantity (Enter), which shows in its list, and its preparation method (Gravar)
     <Fact>
     Public Sub ComposicaoComModoPreparoGravada()
         Produto(99127104, "TESTE I27 CAIPIRINHA", "15")
@@ -237,13 +239,16 @@ Public Class Cadastros2Tests
                 Tecla(t, "txtCodigoProduto_KeyDown", "txtCodigoProduto", Keys.Enter)
                 CType(Tela.Membro(t, "txtQuantidadeProduto"), Control).Text = "0,500"
                 Tecla(t, "txtQuantidadeProduto_KeyDown", "txtQuantidadeProduto", Keys.Enter)
+                Dim grade = CType(Tela.Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Assert.Contains("TESTE I27 LIMAO", Enumerable.Range(0, grade.DataRowCount).Select(Function(i) grade.GetRowCellDisplayText(i, "Nome Produto")))
                 CType(Tela.Membro(t, "txtReceita"), Control).Text = "MACERAR O LIMAO"
                 CType(Tela.Membro(t, "btnGravar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
                 Application.DoEvents()
             End Sub)
         Assert.True(SemErro(mensagens) AndAlso mensagens.Contains("Modo de preparo gravado !"), String.Join(" / ", mensagens))
-        Dim linha = Ambiente.Consulta("SELECT [Código Produto], [Quantidade] FROM [Composições] WHERE [Código Composto] = 99127104 AND [Loja] = 1")
+        Dim linha = Ambiente.Consulta("SELECT [Código Composição], [Quantidade] FROM [Composições] WHERE [Código Composto] = 99127104 AND [Loja] = 1")
         Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal(99127105, CInt(linha.Rows(0)(0)))
         Assert.Equal(0.5D, CDec(linha.Rows(0)("Quantidade")))
         Assert.Equal("MACERAR O LIMAO", CStr(Ambiente.Consulta("SELECT [Modo Preparo] FROM [Modo Preparo] WHERE [Código Produto] = 99127104 AND [Loja] = 1").Rows(0)(0)))
     End Sub
@@ -409,6 +414,54 @@ Public Class Cadastros2Tests
         Assert.Equal(12.5D, CDec(linha.Rows(0)("Comissao")))
         Assert.Equal(10, CInt(linha.Rows(0)("DiaMesVencimento")))
         Assert.Equal("APLICATIVOS", CStr(linha.Rows(0)("Plano Contas 2")))
+    End Sub
+
+    ' J-054-45 copy to the other stores (multi-store licence, copying registrations on): the
+    ' composition just saved is copied, on "Todas" of the copy question, to the operator's other
+    ' store that sells the product
+    <Fact>
+    Public Sub ComposicaoReplicadaNasOutrasLojas()
+        Produto(99127104, "TESTE I27 CAIPIRINHA", "15")
+        Ambiente.Consulta("UPDATE [Estoque] SET [Produto Composto] = 1 WHERE [Código Produto] = 99127104")
+        Produto(99127105, "TESTE I27 LIMAO", "1")
+        Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Nome Loja]) VALUES (99127, 'TESTE I27 LOJA')")
+        Ambiente.Consulta("INSERT INTO [loja_usuario] ([usuario], [Loja]) VALUES (1, 99127)")
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Loja], [Produto Composto]) VALUES (99127104, 'TESTE I27 CAIPIRINHA', 99127, 1)")
+        Dim guardados = {Licenca_Multilojas, Licenca_Multilojas_QTDE, Config.Config_MultiLojas_ReplicarCadastro}
+        Licenca_Multilojas = True : Licenca_Multilojas_QTDE = 5 : Config.Config_MultiLojas_ReplicarCadastro = True
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_Composicoes)(
+                Sub() FuncoesDados.TelaCadastroComposicoes(False, False),
+                Sub(t)
+                    CType(Tela.Membro(t, "txtCodigoComposto"), Control).Text = "99127104"
+                    Tecla(t, "txtCodigoComposto_KeyDown", "txtCodigoComposto", Keys.Enter)
+                    CType(Tela.Membro(t, "txtCodigoProduto"), Control).Text = "99127105"
+                    Tecla(t, "txtCodigoProduto_KeyDown", "txtCodigoProduto", Keys.Enter)
+                    CType(Tela.Membro(t, "txtQuantidadeProduto"), Control).Text = "0,500"
+                    QuandoAbrir(Of FRM_ReplicarCadastrosMultilojas)(Sub(r) CType(Tela.Membro(r, "btnTodas"), DevExpress.XtraEditors.SimpleButton).PerformClick())
+                    Tecla(t, "txtQuantidadeProduto_KeyDown", "txtQuantidadeProduto", Keys.Enter)
+                End Sub)
+            Assert.True(SemErro(mensagens), String.Join(" / ", mensagens))
+        Finally
+            Licenca_Multilojas = CBool(guardados(0)) : Licenca_Multilojas_QTDE = CInt(guardados(1)) : Config.Config_MultiLojas_ReplicarCadastro = CBool(guardados(2))
+        End Try
+        Dim linha = Ambiente.Consulta("SELECT [Código Composição], [Quantidade] FROM [Composições] WHERE [Código Composto] = 99127104 AND [Loja] = 99127")
+        Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal(99127105, CInt(linha.Rows(0)(0)))
+        Assert.Equal(0.5D, CDec(linha.Rows(0)("Quantidade")))
+    End Sub
+
+    ''' <summary>Acts on a modal screen the step opens, once it is up.</summary>
+    Private Shared Sub QuandoAbrir(Of F As Form)(ByVal acao As Action(Of F))
+        Dim relogio As New Timer With {.Interval = 200}
+        AddHandler relogio.Tick, Sub()
+                                     Dim tela = Application.OpenForms.OfType(Of F)().FirstOrDefault(Function(x) x.Visible)
+                                     If tela Is Nothing Then Return
+                                     relogio.Stop()
+                                     relogio.Dispose()
+                                     acao(tela)
+                                 End Sub
+        relogio.Start()
     End Sub
 
 End Class
