@@ -4115,10 +4115,10 @@ CREATE TABLE [Mapa Resumo] (
 [Venda Bruta] varchar(100) NULL,
 [Data/Hora Instalacao SB] datetime NULL,
 [MF Adicional] varchar(100) NULL,
-[Tipo ECF] int NULL,
+[Tipo ECF] varchar(100) NULL,
 [Marca ECF] varchar(100) NULL,
 [Modelo ECF] varchar(100) NULL,
-[Versao do SB] int NULL,
+[Versao do SB] varchar(100) NULL,
 [Nº Ordem Usuario] int NULL,
 [Data/Hora Emissao Z] datetime NULL,
 [Totalizador Geral] decimal(18,4) NULL,
@@ -4217,10 +4217,10 @@ CREATE TABLE [Mapa Resumo Local] (
 [Venda Bruta] varchar(100) NULL,
 [Data/Hora Instalacao SB] datetime NULL,
 [MF Adicional] varchar(100) NULL,
-[Tipo ECF] int NULL,
+[Tipo ECF] varchar(100) NULL,
 [Marca ECF] varchar(100) NULL,
 [Modelo ECF] varchar(100) NULL,
-[Versao do SB] int NULL,
+[Versao do SB] varchar(100) NULL,
 [Nº Ordem Usuario] int NULL,
 [Data/Hora Emissao Z] datetime NULL,
 [Totalizador Geral] decimal(18,4) NULL,
@@ -6862,13 +6862,18 @@ CREATE PROCEDURE [Adicional_Insert]
 @Operador varchar(255) = NULL,
 @Atualiza_Data datetime = NULL
 AS
-INSERT INTO [Adicional] ([Código Produto], [Codigo Especial], [Loja], [Operador], [Atualiza Data]) VALUES (@Código_Produto, @Codigo_Especial, @Loja, @Operador, @Atualiza_Data)
+-- an add-on of a product, in the table the add-ons' screen deletes from
+INSERT INTO [Adicionais] ([Código Produto], [Código Adicional], [Loja], [Operador], [Data Atualização]) VALUES (@Código_Produto, @Codigo_Especial, @Loja, @Operador, @Atualiza_Data)
 GO
 CREATE PROCEDURE [Adicional_Select]
 @Codigo_Composto int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Adicional] WHERE (@Codigo_Composto IS NULL OR [Codigo Composto] = @Codigo_Composto) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the product's add-ons with the menu data the screen's list shows
+SELECT A.[Código Adicional], E.[Nome Produto], E.[Grupo], E.[Subgrupo], E.[Preço Venda], E.[Unidade], E.[Não Exibir no Cardápio]
+FROM [Adicionais] A LEFT JOIN [Estoque] E ON E.[Código Produto] = A.[Código Adicional] AND E.[Loja] = A.[Loja]
+WHERE A.[Código Produto] = @Codigo_Composto AND A.[Loja] = @Loja
+ORDER BY E.[Nome Produto]
 GO
 CREATE PROCEDURE [Area_Loja_Carrega_Grade]
 AS
@@ -8071,7 +8076,14 @@ CREATE PROCEDURE [Composicao_Select]
 @Código_Composto int = NULL,
 @LOJA int = NULL
 AS
-SELECT * FROM [Composições] WHERE (@Código_Composto IS NULL OR [Código Composto] = @Código_Composto) AND (@LOJA IS NULL OR [LOJA] = @LOJA)
+-- the components of a composed product as its screens list and copy them: the component's code
+-- as [Código Produto], with its menu data, its purchase price and the cost of the quantity used
+SELECT C.[Código Composto], C.[Código Composição] AS [Código Produto], E.[Nome Produto], E.[Grupo], E.[Subgrupo], E.[Unidade],
+  E.[Preço Compra] AS [Preço], C.[Quantidade] * E.[Preço Compra] / ISNULL(NULLIF(E.[Dividido por], 0), 1) AS [Custo],
+  C.[Quantidade], ISNULL(C.[Exibir Venda], 0) AS [Exibir Venda], C.[LOJA]
+FROM [Composições] C LEFT JOIN [Estoque] E ON E.[Código Produto] = C.[Código Composição] AND E.[Loja] = C.[LOJA]
+WHERE C.[Código Composto] = @Código_Composto AND C.[LOJA] = @LOJA
+ORDER BY E.[Nome Produto]
 GO
 CREATE PROCEDURE [Composicoes_Almoxarifado_Limpa]
 AS
@@ -12312,10 +12324,10 @@ CREATE PROCEDURE [Mapa_Resumo_Insert]
 @Data_Movimento datetime = NULL,
 @Nº_Serie_ECF varchar(100) = NULL,
 @MF_Adicional varchar(100) = NULL,
-@Tipo_ECF int = NULL,
+@Tipo_ECF varchar(100) = NULL,
 @Marca_ECF varchar(100) = NULL,
 @Modelo_ECF varchar(100) = NULL,
-@Versao_do_SB int = NULL,
+@Versao_do_SB varchar(100) = NULL,
 @Data_Hora_Instalacao_SB datetime = NULL,
 @Nº_ECF int = NULL,
 @Nº_Ordem_Usuario int = NULL,
@@ -12405,10 +12417,17 @@ CREATE PROCEDURE [Mapa_Resumo_Insert]
 @SAT bit = NULL
 AS
 -- unused: @Gravado_Operador (the local map of the Z has no column for who recorded it; [Manual] marks hand-entered ones)
--- unused: @Destino_Servidor (the server is the connection the caller opens)
 -- unused: @NFCe @SAT (the terminal's mode, kept in its settings, not in the map of the Z)
 INSERT INTO [Mapa Resumo Local] ([Data Movimento], [Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB], [Data/Hora Instalacao SB], [Nº ECF], [Nº Ordem Usuario], [CRZ], [COO], [CRO], [Data/Hora Emissao Z], [Venda Bruta], [Totalizador Geral], [Z Automatica], [TP 01], [TP 02], [TP 03], [TP 04], [TP 05], [TP 06], [TP 07], [TP 08], [TP 09], [TP 10], [TP 11], [TP 12], [TP 13], [TP 14], [TP 15], [TP 16], [Tipo TP 01], [Tipo TP 02], [Tipo TP 03], [Tipo TP 04], [Tipo TP 05], [Tipo TP 06], [Tipo TP 07], [Tipo TP 08], [Tipo TP 09], [Tipo TP 10], [Tipo TP 11], [Tipo TP 12], [Tipo TP 13], [Tipo TP 14], [Tipo TP 15], [Tipo TP 16], [Base Calculo TP 01], [Base Calculo TP 02], [Base Calculo TP 03], [Base Calculo TP 04], [Base Calculo TP 05], [Base Calculo TP 06], [Base Calculo TP 07], [Base Calculo TP 08], [Base Calculo TP 09], [Base Calculo TP 10], [Base Calculo TP 11], [Base Calculo TP 12], [Base Calculo TP 13], [Base Calculo TP 14], [Base Calculo TP 15], [Base Calculo TP 16], [Nº Caixa], [Nº Loja], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ISSQN], [Totalizador de Nao Incidencia de ISSQN], [Totalizador de Substituicao Tributaria de ISSQN], [Totalizador de Descontos em ICMS], [Totalizador de Descontos em ISSQN], [Totalizador de Acrescimos em ICMS], [Totalizador de Acrescimos em ISSQN], [Totalizador de Cancelamentos em ICMS], [Totalizador de Cancelamentos em ISSQN], [Totalizadores Parciais Nao Sujeitos ao ICMS], [Totalizador de Sangria], [Totalizador de Suprimento], [Totalizador de Cancelamentos de Nao Fiscais], [Totalizador de Descontos de Nao Fiscais], [Totalizador de Acrescimos de Nao Fiscais], [Incidencia Desconto ISSQN], [CNPJ], [IE], [Venda Líquida], [Gravar em Moviment], [Manual])
 VALUES (@Data_Movimento, @Nº_Serie_ECF, @MF_Adicional, @Tipo_ECF, @Marca_ECF, @Modelo_ECF, @Versao_do_SB, @Data_Hora_Instalacao_SB, @Nº_ECF, @Nº_Ordem_Usuario, @CRZ, @COO, @CRO, @Data_Hora_Emissao_Z, @Venda_Bruta, @Totalizador_Geral, @Z_Automatica, @TP_01, @TP_02, @TP_03, @TP_04, @TP_05, @TP_06, @TP_07, @TP_08, @TP_09, @TP_10, @TP_11, @TP_12, @TP_13, @TP_14, @TP_15, @TP_16, @Tipo_TP_01, @Tipo_TP_02, @Tipo_TP_03, @Tipo_TP_04, @Tipo_TP_05, @Tipo_TP_06, @Tipo_TP_07, @Tipo_TP_08, @Tipo_TP_09, @Tipo_TP_10, @Tipo_TP_11, @Tipo_TP_12, @Tipo_TP_13, @Tipo_TP_14, @Tipo_TP_15, @Tipo_TP_16, @Base_Calculo_TP_01, @Base_Calculo_TP_02, @Base_Calculo_TP_03, @Base_Calculo_TP_04, @Base_Calculo_TP_05, @Base_Calculo_TP_06, @Base_Calculo_TP_07, @Base_Calculo_TP_08, @Base_Calculo_TP_09, @Base_Calculo_TP_10, @Base_Calculo_TP_11, @Base_Calculo_TP_12, @Base_Calculo_TP_13, @Base_Calculo_TP_14, @Base_Calculo_TP_15, @Base_Calculo_TP_16, @Nº_Caixa, @Nº_Loja, @Totalizador_de_Insencao_de_ICMS, @Totalizador_de_Nao_Incidencia_de_ICMS, @Totalizador_de_Substituicao_Tributaria_de_ICMS, @Totalizador_de_Insencao_de_ISSQN, @Totalizador_de_Nao_Incidencia_de_ISSQN, @Totalizador_de_Substituicao_Tributaria_de_ISSQN, @Totalizador_de_Descontos_em_ICMS, @Totalizador_de_Descontos_em_ISSQN, @Totalizador_de_Acrescimos_em_ICMS, @Totalizador_de_Acrescimos_em_ISSQN, @Totalizador_de_Cancelamentos_em_ICMS, @Totalizador_de_Cancelamentos_em_ISSQN, @Totalizadores_Parciais_Nao_Sujeitos_ao_ICMS, @Totalizador_de_Sangria, @Totalizador_de_Suprimento, @Totalizador_de_Cancelamentos_de_Nao_Fiscais, @Totalizador_de_Descontos_de_Nao_Fiscais, @Totalizador_de_Acrescimos_de_Nao_Fiscais, @Incidencia_Desconto_ISSQN, @CNPJ, @IE, @Venda_Líquida, @Gravar_em_Moviment, 0)
+-- @Destino_Servidor 1 (a Z typed by hand in the back office): the map goes to the server's
+-- [Mapa Resumo] of the store at once, as a register's transfer of its local map does
+IF @Destino_Servidor = 1
+BEGIN
+    INSERT INTO [Mapa Resumo] ([Data Movimento], [Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB], [Data/Hora Instalacao SB], [Nº ECF], [Nº Ordem Usuario], [CRZ], [COO], [CRO], [Data/Hora Emissao Z], [Venda Bruta], [Totalizador Geral], [Z Automatica], [TP 01], [TP 02], [TP 03], [TP 04], [TP 05], [TP 06], [TP 07], [TP 08], [TP 09], [TP 10], [TP 11], [TP 12], [TP 13], [TP 14], [TP 15], [TP 16], [Tipo TP 01], [Tipo TP 02], [Tipo TP 03], [Tipo TP 04], [Tipo TP 05], [Tipo TP 06], [Tipo TP 07], [Tipo TP 08], [Tipo TP 09], [Tipo TP 10], [Tipo TP 11], [Tipo TP 12], [Tipo TP 13], [Tipo TP 14], [Tipo TP 15], [Tipo TP 16], [Base Calculo TP 01], [Base Calculo TP 02], [Base Calculo TP 03], [Base Calculo TP 04], [Base Calculo TP 05], [Base Calculo TP 06], [Base Calculo TP 07], [Base Calculo TP 08], [Base Calculo TP 09], [Base Calculo TP 10], [Base Calculo TP 11], [Base Calculo TP 12], [Base Calculo TP 13], [Base Calculo TP 14], [Base Calculo TP 15], [Base Calculo TP 16], [Nº Caixa], [Nº Loja], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ISSQN], [Totalizador de Nao Incidencia de ISSQN], [Totalizador de Substituicao Tributaria de ISSQN], [Totalizador de Descontos em ICMS], [Totalizador de Descontos em ISSQN], [Totalizador de Acrescimos em ICMS], [Totalizador de Acrescimos em ISSQN], [Totalizador de Cancelamentos em ICMS], [Totalizador de Cancelamentos em ISSQN], [Totalizadores Parciais Nao Sujeitos ao ICMS], [Totalizador de Sangria], [Totalizador de Suprimento], [Totalizador de Cancelamentos de Nao Fiscais], [Totalizador de Descontos de Nao Fiscais], [Totalizador de Acrescimos de Nao Fiscais], [Incidencia Desconto ISSQN], [CNPJ], [IE], [Venda Líquida], [Gravar em Moviment], [Manual], [Código Loja])
+    SELECT [Data Movimento], [Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB], [Data/Hora Instalacao SB], [Nº ECF], [Nº Ordem Usuario], [CRZ], [COO], [CRO], [Data/Hora Emissao Z], [Venda Bruta], [Totalizador Geral], [Z Automatica], [TP 01], [TP 02], [TP 03], [TP 04], [TP 05], [TP 06], [TP 07], [TP 08], [TP 09], [TP 10], [TP 11], [TP 12], [TP 13], [TP 14], [TP 15], [TP 16], [Tipo TP 01], [Tipo TP 02], [Tipo TP 03], [Tipo TP 04], [Tipo TP 05], [Tipo TP 06], [Tipo TP 07], [Tipo TP 08], [Tipo TP 09], [Tipo TP 10], [Tipo TP 11], [Tipo TP 12], [Tipo TP 13], [Tipo TP 14], [Tipo TP 15], [Tipo TP 16], [Base Calculo TP 01], [Base Calculo TP 02], [Base Calculo TP 03], [Base Calculo TP 04], [Base Calculo TP 05], [Base Calculo TP 06], [Base Calculo TP 07], [Base Calculo TP 08], [Base Calculo TP 09], [Base Calculo TP 10], [Base Calculo TP 11], [Base Calculo TP 12], [Base Calculo TP 13], [Base Calculo TP 14], [Base Calculo TP 15], [Base Calculo TP 16], [Nº Caixa], [Nº Loja], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ISSQN], [Totalizador de Nao Incidencia de ISSQN], [Totalizador de Substituicao Tributaria de ISSQN], [Totalizador de Descontos em ICMS], [Totalizador de Descontos em ISSQN], [Totalizador de Acrescimos em ICMS], [Totalizador de Acrescimos em ISSQN], [Totalizador de Cancelamentos em ICMS], [Totalizador de Cancelamentos em ISSQN], [Totalizadores Parciais Nao Sujeitos ao ICMS], [Totalizador de Sangria], [Totalizador de Suprimento], [Totalizador de Cancelamentos de Nao Fiscais], [Totalizador de Descontos de Nao Fiscais], [Totalizador de Acrescimos de Nao Fiscais], [Incidencia Desconto ISSQN], [CNPJ], [IE], [Venda Líquida], [Gravar em Moviment], [Manual], [Nº Loja] FROM [Mapa Resumo Local] WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [CRZ] = @CRZ
+    DELETE FROM [Mapa Resumo Local] WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [CRZ] = @CRZ
+END
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select]
 @Loja int = NULL
@@ -12428,10 +12447,10 @@ CREATE PROCEDURE [Mapa_Resumo_Update]
 @Data_Movimento datetime = NULL,
 @Nº_Serie_ECF varchar(100) = NULL,
 @MF_Adicional varchar(100) = NULL,
-@Tipo_ECF int = NULL,
+@Tipo_ECF varchar(100) = NULL,
 @Marca_ECF varchar(100) = NULL,
 @Modelo_ECF varchar(100) = NULL,
-@Versao_do_SB int = NULL,
+@Versao_do_SB varchar(100) = NULL,
 @Data_Hora_Instalacao_SB datetime = NULL,
 @Nº_ECF int = NULL,
 @Nº_Ordem_Usuario int = NULL,
@@ -14517,7 +14536,10 @@ CREATE PROCEDURE [Produto_Seleciona_Dados]
 @arzCodigo decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE [Código Produto] = @arzCodigo AND (@Loja IS NULL OR [Loja] = @Loja)
+-- with the scale flag under the name the sale reads, and the happy hour's "one product only" flag
+-- of the product as a parent (the happy hour screen reads it)
+SELECT E.*, E.[Pesável] AS [Pesavel], (SELECT TOP 1 H.[SomenteUmProduto] FROM [ProdutoHappyHour] H WHERE H.[CodProdutoPai] = E.[Código Produto] AND H.[CodLoja] = E.[Loja]) AS [somenteumproduto]
+FROM [Estoque] E WHERE E.[Código Produto] = @arzCodigo AND (@Loja IS NULL OR E.[Loja] = @Loja)
 GO
 CREATE PROCEDURE [Produto_Seleciona_Dados_Venda]
 @Codigo_Produto_1 float = NULL,
