@@ -92,7 +92,7 @@ namespace NFe.Tests
                     {
                         var tela = telas[atendidas.Count];
                         atendidas.Add(caixa);
-                        caixa.BeginInvoke(new Action(() => { try { tela(caixa); } catch (Exception ex) { textos.Add(ex.ToString()); } }));
+                        caixa.BeginInvoke(new Action(() => { try { tela(caixa); } catch (Exception ex) { textos.Add(ex.ToString()); caixa.Dispose(); } }));
                         continue;
                     }
                     textos.Add(string.Join(" ", caixa.Controls.Cast<Control>().Select(c => c.Text)) + string.Join("|", caixa.GetType().GetFields(System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Where(x => x.FieldType == typeof(string)).Select(x => (string)x.GetValue(caixa))));

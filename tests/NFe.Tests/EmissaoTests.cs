@@ -22,21 +22,22 @@ namespace NFe.Tests
         public EmissaoTests()
         {
             Ambiente.Prepara();
-            lojaAntes = Linha("SELECT [CNPJ], [Inscrição Estadual], [InscricaoMunicipal], [CNAE], [Razão Social], [IBGE Cidade], [IBGE Estado], [CRT], [SERIE], [Num_NFe_Atual], [NOMECERTIFICADO], [Endereço], [Número], [Bairro], [Cidade], [CEP] FROM [Lojas] WHERE [Código Loja] = 1");
+            lojaAntes = Linha("SELECT [CNPJ], [Inscrição Estadual], [InscricaoMunicipal], [CNAE], [Razão Social], [IBGE Cidade], [IBGE Estado], [CRT], [SERIE], [Num_NFe_Atual], [NOMECERTIFICADO], [Endereço], [Número], [Bairro], [Cidade], [CEP], [DDD], [Telefone] FROM [Lojas] WHERE [Código Loja] = 1");
             Limpar();
             Ambiente.Consulta(
                 "INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [CNPJ], [Tipo_Pessoa], [Inscricao_Estadual], [Endereço], [Numero], [Bairro], [Cidade], [UF], [IBGE_Municipio], [CEP], [DDD], [Telefone]) " +
-                $"VALUES ({Cliente}, 1, 'MERCEARIA NFE TESTE', '11444777000161', 1, '110042490114', 'RUA DAS NOTAS', 15, 'CENTRO', 'SAO PAULO', 'SP', 3550308, '01001000', '11', '33334444'); " +
-                "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Grupo], [Subgrupo], [Unidade], [Preço Venda], [Preço Compra], [COD_NCM], [CFOP_Venda], [Imposto], [CST_CSOSN_Venda], [CST_PIS], [CST_COFINS], [PIS], [COFINS], [PIS_Tipo_Calculo], [COFINS_TIPO_CALCULO], [TIPO_ITEM]) " +
-                $"VALUES ({Produto}, 1, 'SUCO DE UVA 1L', 'BEBIDAS', 'SUCOS', 'UN', 12.5, 6, 22029900, '5102', 18, '000', '01', '01', 1.65, 7.6, 'PERCENTUAL', 'PERCENTUAL', '00'); " +
+                $"VALUES ({Cliente}, 1, 'MERCEARIA NFE TESTE', '11444777000161', 1, '110042490114', 'RUA DAS NOTAS', 15, 'CENTRO', 'SAO PAULO', 'SP', 3550308, '01001-000', '11', '33334444'); " +
+                "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Grupo], [Subgrupo], [Unidade], [Preço Venda], [Preço Compra], [COD_NCM], [CFOP_Venda], [Imposto], [CST_CSOSN_Venda], [CST_PIS], [CST_COFINS], [PIS], [COFINS], [PIS_Tipo_Calculo], [COFINS_TIPO_CALCULO], [TIPO_ITEM], [Tributo], [CSOSN], [Permitir Venda Fracionada], [Não exibir no cardápio], " +
+                "[ValorTributosFederais], [ValorTributosEstaduais], [ValorTributosMunicipais], [PercentualTributosFederais], [PercentualTributosEstaduais], [PercentualTributosMunicipais], [Fonte], [Chave], [BC_ICMSST_Entrada], [Valor_ICMSST_Entrada]) " +
+                $"VALUES ({Produto}, 1, 'SUCO DE UVA 1L', 'BEBIDAS', 'SUCOS', 'UN', 12.5, 6, 22029900, '5102', 18, '000', '01', '01', 1.65, 7.6, 'PERCENTUAL', 'PERCENTUAL', '00', 'T', 0, 0, 0, 1.69, 2.25, 0, 13.45, 18, 0, 'IBPT', 'A1B2C3', 0, 0); " +
                 "INSERT INTO [CST] ([Codigo], [Origem], [DigitoCST], [Grupo], [Nome CST], [Operador], [CalculoAutomatico], [ObrigatoriedadeBaseCalculo], [ObrigatoriedadeReducaoBaseCalculo], [ObrigatoriedadeAliquota], [OrdemTagXML], [ComporBaseCalculoNota]) " +
                 "VALUES ('000', '0', '00', '00', 'TRIBUTADA INTEGRALMENTE', 'NFe.Tests', 1, 2, 0, 2, 2, 1); " +
                 "INSERT INTO [CST PIS] ([Loja], [Código CST], [Nome CST], [CalculoAutomatico], [ObrigatoriedadeInformacoesFiscais], [BloquearTipoCalculo], [Grupo]) VALUES (-1, '01', 'ALIQUOTA BASICA', 1, 2, 0, 3); " +
                 $"INSERT INTO [TipoNota] ([Codigo], [Saida], [Descricao]) VALUES ({TipoNota}, 1, 'VENDA NFE TESTE'); " +
                 "INSERT INTO [TIPONF_CFOP] ([ID_TIPO_NOTA], [NATUREZA_OPERACAO], [COD_CFOP_TRIB], [COD_CFOP_SUBS], [COD_CFOP_SERV], [TipoDoc], [FinalidadeNFe], [MovimentaEstoque], [RealizaRecebimento], [Tributado], [TributadoPISCOFINS], [COD_CST]) " +
-                $"VALUES ({TipoNota}, 'VENDA DE MERCADORIA', '5102', '5405', '5933', 1, 1, 0, 0, 1, 1, 0); " +
+                $"VALUES ({TipoNota}, 'VENDA DE MERCADORIA', '5102', '5405', '5933', 0, 1, 0, 0, 1, 1, 0); " +
                 "UPDATE [Lojas] SET [CNPJ] = '11222333000181', [Inscrição Estadual] = '110042490114', [InscricaoMunicipal] = '1234', [CNAE] = '5611201', [Razão Social] = 'LOJA 1 LTDA', " +
-                "[IBGE Cidade] = 3550308, [IBGE Estado] = 35, [CRT] = '3', [SERIE] = '1', [Num_NFe_Atual] = '41', [Endereço] = 'RUA DA LOJA', [Número] = 100, [Bairro] = 'CENTRO', [Cidade] = 'SAO PAULO', [CEP] = '01002000' WHERE [Código Loja] = 1");
+                "[IBGE Cidade] = 3550308, [IBGE Estado] = 35, [CRT] = '3', [SERIE] = '1', [Num_NFe_Atual] = '41', [Endereço] = 'RUA DA LOJA', [Número] = 100, [Bairro] = 'CENTRO', [Cidade] = 'SAO PAULO', [CEP] = '01002000', [DDD] = '11', [Telefone] = '32221100' WHERE [Código Loja] = 1");
         }
 
         public void Dispose()
@@ -44,7 +45,7 @@ namespace NFe.Tests
             Limpar();
             using (var cn = Conexao())
             {
-                var cmd = new SqlCommand("UPDATE [Lojas] SET [CNPJ] = @p0, [Inscrição Estadual] = @p1, [InscricaoMunicipal] = @p2, [CNAE] = @p3, [Razão Social] = @p4, [IBGE Cidade] = @p5, [IBGE Estado] = @p6, [CRT] = @p7, [SERIE] = @p8, [Num_NFe_Atual] = @p9, [NOMECERTIFICADO] = @p10, [Endereço] = @p11, [Número] = @p12, [Bairro] = @p13, [Cidade] = @p14, [CEP] = @p15 WHERE [Código Loja] = 1", cn);
+                var cmd = new SqlCommand("UPDATE [Lojas] SET [CNPJ] = @p0, [Inscrição Estadual] = @p1, [InscricaoMunicipal] = @p2, [CNAE] = @p3, [Razão Social] = @p4, [IBGE Cidade] = @p5, [IBGE Estado] = @p6, [CRT] = @p7, [SERIE] = @p8, [Num_NFe_Atual] = @p9, [NOMECERTIFICADO] = @p10, [Endereço] = @p11, [Número] = @p12, [Bairro] = @p13, [Cidade] = @p14, [CEP] = @p15, [DDD] = @p16, [Telefone] = @p17 WHERE [Código Loja] = 1", cn);
                 for (int i = 0; i < lojaAntes.Length; i++) cmd.Parameters.AddWithValue("@p" + i, lojaAntes[i]);
                 cmd.ExecuteNonQuery();
             }
@@ -52,6 +53,9 @@ namespace NFe.Tests
 
         static void Limpar()
         {
+            Ambiente.Consulta("DELETE FROM [NFe Transportadora] WHERE [GuidNFe] IN (SELECT [GuidNFe] FROM [ECF Log Local] WHERE [codigo_cliente] = " + Cliente + "); " +
+                "DELETE FROM [ECF Log] WHERE [GuidNfe] IN (SELECT [GuidNFe] FROM [ECF Log Local] WHERE [codigo_cliente] = " + Cliente + "); " +
+                "DELETE FROM [ECF Log Local] WHERE [codigo_cliente] = " + Cliente);
             Ambiente.Consulta($"DELETE FROM [Clientes] WHERE [Código Cliente] = {Cliente}; DELETE FROM [Estoque] WHERE [Código Produto] = {Produto}; " +
                 $"DELETE FROM [TipoNota] WHERE [Codigo] = {TipoNota}; DELETE FROM [TIPONF_CFOP] WHERE [ID_TIPO_NOTA] = {TipoNota}; DELETE FROM [NFe Itens] WHERE [Produto_CodigoProduto] = {Produto}; " +
                 "DELETE FROM [CST] WHERE [Operador] = 'NFe.Tests'; DELETE FROM [CST PIS] WHERE [Loja] = -1");
@@ -91,7 +95,7 @@ namespace NFe.Tests
         // J-065-2 (with J-065-4): a note of the seeded type for the seeded client and product,
         // issued from the screen: its items are saved, its XML signed in the outgoing folder, and
         // the store's number advanced.
-        [Fact(Skip = "unfinished: the test process ends inside frmInclusaoAlteracaoProduto (product search or save) before the note is issued; see README")]
+        [Fact]
         public void EmitirNFe()
         {
             var certificado = Ambiente.CertificadoNoRepositorio();
@@ -99,6 +103,10 @@ namespace NFe.Tests
             Ambiente.Consulta("UPDATE [NFe] SET [AssinarXMLNFe] = 1; UPDATE [Lojas] SET [NOMECERTIFICADO] = '" + certificado.SubjectName.Name + "' WHERE [Código Loja] = 1");
             NFe.Util.SessionMisterChef.CodigoLojaSelecionada = 1;
             NFe.Util.SessionMisterChef.CarregarConfiguracaoEmissaoNFe();
+            // what the host's start leaves: the open register's period and number, the operator
+            ClassesMisterChefNet.Configuracoes.Config.ConfigPeriodo = "1";
+            ClassesMisterChefNet.Configuracoes.Config.CaixaNumero = "1";
+            ClassesMisterChefNet.Configuracoes.Config.ConfigUsuarioNome = "NFE TESTE";
             foreach (var antigo in Directory.Exists("C:/Ms/Sellerionet/NF-e/Enviar") ? Directory.GetFiles("C:/Ms/Sellerionet/NF-e/Enviar") : new string[0]) File.Delete(antigo);
             try { Emitir(); }
             finally
@@ -136,7 +144,8 @@ namespace NFe.Tests
                 Ambiente.Campo<DevExpress.XtraEditors.TextEdit>(produto, "txtQuantidade").Text = "2";
                 Ambiente.Campo<DevExpress.XtraBars.BarButtonItem>(produto, "btnMenuGravar").PerformClick();
             });
-            Assert.True(mensagens.Any(m => m.Contains("sucesso")), string.Join("; ", mensagens));
+            var erros = (Ambiente.Campo<DevExpress.XtraGrid.GridControl>(form, "gridErros").DataSource as System.Collections.IEnumerable)?.Cast<EmissorEletronico.Common.DetalheErroNFe>().Select(e => e.ModuloDescricao + "/" + e.CampoDescricao + ": " + e.Descricao) ?? new string[0];
+            Assert.True(mensagens.Any(m => m.Contains("sucesso")), string.Join("; ", mensagens.Concat(erros)));
             Assert.Equal("42", Linha("SELECT [Num_NFe_Atual] FROM [Lojas] WHERE [Código Loja] = 1")[0].ToString());
             Assert.Equal(2m, Convert.ToDecimal(Linha($"SELECT [Quantidade] FROM [NFe Itens] WHERE [Produto_CodigoProduto] = {Produto}")[0]));
             string xml = File.ReadAllText(Directory.GetFiles("C:/Ms/Sellerionet/NF-e/Enviar").Single());

@@ -52,12 +52,13 @@ namespace NFe.Business
         /// <returns>Lista de objetos de dominio <see cref="CfopDTO"/> que representa um CFOP.</returns>
         public List<CfopDTO> ObterCFOPsPorTipoDocumento(TipoDocumentoEnum tipo)
         {
-            // The first digit of the CFOP decides the filter. Nfe keeps codes starting with 1, 2
-            // or 3, and every other type keeps 5, 6 or 7. For example, "5102" is listed only for
-            // non-Nfe types.
+            // The first digit of the CFOP decides the filter. An inbound note keeps codes starting
+            // with 1, 2 or 3 (the older edition's member Nfe here), and an outbound one keeps 5, 6
+            // or 7, as the item's own call with Saida expects. For example, "5102" is listed only
+            // for outbound notes.
             char[] _cfopPermitidos = null;
 
-            if (tipo == TipoDocumentoEnum.Saida)
+            if (tipo == TipoDocumentoEnum.Entrada)
             {
                 _cfopPermitidos = new char[] { '1', '2', '3' };
             }
@@ -86,7 +87,7 @@ namespace NFe.Business
             // kept only when its Finalidade equals the given value exactly.
             char[] _cfopPermitidos = null;
 
-            if (tipo == TipoDocumentoEnum.Saida)
+            if (tipo == TipoDocumentoEnum.Entrada)
             {
                 _cfopPermitidos = new char[] { '1', '2', '3' };
             }
