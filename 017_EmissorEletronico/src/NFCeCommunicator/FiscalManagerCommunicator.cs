@@ -312,7 +312,8 @@ namespace EmissorEletronico.NFCeCommunicator
             limparRetornos();
 
             // 2. Enviar arquivo
-            FileInfo arquivoParaEnviar = new FileInfo(nomeArquivoXML);
+            // the folders are Windows paths: their separator is this system's, so Name is the file's
+            FileInfo arquivoParaEnviar = new FileInfo(nomeArquivoXML.Replace('\\', Path.DirectorySeparatorChar));
             if (arquivoParaEnviar.Exists)
             {
                 // Copies only the file name into the watched folder. CopyTo throws if a file with

@@ -1,0 +1,66 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The fiscal jobs (J-054-96..107) on store 1's NFC-e settings and rows the tests seed, put back
+''' after each test.
+''' </summary>
+Public Class FiscalTests
+    Implements IDisposable
+
+    Private ReadOnly nfceAntes As DataRow
+
+    Public Sub New()
+        Tela.Retaguarda()
+        nfceAntes = Ambiente.Consulta("SELECT [NumeroSerie_NFCe], [NumeroNotaAtual_NFCe], [AssinarXML_NFCe], [Homologacao_NFCe] FROM [NFe]").Rows(0)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ambiente.Consulta("UPDATE [NFe] SET [NumeroSerie_NFCe] = " & Valor(nfceAntes(0)) & ", [NumeroNotaAtual_NFCe] = " & Valor(nfceAntes(1)) & ", [AssinarXML_NFCe] = " & Valor(nfceAntes(2)) & ", [Homologacao_NFCe] = " & Valor(nfceAntes(3)))
+        Tela.Fim()
+    End Sub
+
+    Private Shared Function Valor(ByVal v As Object) As String
+        If IsDBNull(v) Then Return "NULL"
+        If TypeOf v Is Boolean Then Return If(CBool(v), "1", "0")
+        Return "'" & CStr(v) & "'"
+    End Function
+
+    ' J-054-100: numbers 7 to 9 of NFC-e series 1 voided from the voiding screen (the touch
+    ' counter's Caixa menu opener): FiscalManager (the stand-in on its default address and
+    ' folder) answers SEFAZ's 102, the screen says so and the current number is moved past them
+    <Fact>
+    Public Sub InutilizacaoNFCeRespondida102()
+        Ambiente.Consulta("UPDATE [NFe] SET [NumeroSerie_NFCe] = '1', [NumeroNotaAtual_NFCe] = 5, [AssinarXML_NFCe] = 0, [Homologacao_NFCe] = 1")
+        Dim retornos = "C:/Ms/Sellerionet/NFCe/Backup/RET"
+        If Directory.Exists(retornos) Then Directory.Delete(retornos, True)
+        Dim mensagens As List(Of String)
+        Using New FiscalManager.FiscalManager("C:/NFCE/NEW", "http://localhost:9010/", New Sefaz.NotasSefaz("Sefaz"))
+            mensagens = Tela.Abre(Of FRM_Inutilizacao_Notas_NFCe)(Sub() FuncoesDados.TelaInutilizarNotasNFCe(),
+                Sub(t)
+                    CType(Membro(t, "txtNumeroInicial"), Control).Text = "7"
+                    CType(Membro(t, "txtNumeroFinal"), Control).Text = "9"
+                    CType(Membro(t, "txtMotivoInutilizacao"), Control).Text = "SALTO NA NUMERACAO"
+                    t.GetType().GetMethod("txtMotivoInutilizacao_KeyDown", Flags).Invoke(t, {Nothing, New KeyEventArgs(Keys.Enter)})
+                End Sub)
+        End Using
+        Assert.True(mensagens.Contains("Notas inutilizadas com sucesso."), String.Join(" / ", mensagens))
+        Dim ret = File.ReadAllText(Directory.GetFiles(retornos).Single())
+        Assert.Contains("102", ret)
+        Assert.Equal(9, CInt(Ambiente.Consulta("SELECT [NumeroNotaAtual_NFCe] FROM [NFe]").Rows(0)(0)))
+    End Sub
+
+    ' the range without its reason: the screen says so and sends nothing
+    <Fact>
+    Public Sub InutilizacaoSemMotivoRecusada()
+        Dim mensagens = Tela.Abre(Of FRM_Inutilizacao_Notas_NFCe)(Sub() FuncoesDados.TelaInutilizarNotasNFCe(),
+            Sub(t)
+                CType(Membro(t, "txtNumeroInicial"), Control).Text = "7"
+                CType(Membro(t, "txtNumeroFinal"), Control).Text = "9"
+                t.GetType().GetMethod("txtMotivoInutilizacao_KeyDown", Flags).Invoke(t, {Nothing, New KeyEventArgs(Keys.Enter)})
+            End Sub)
+        Assert.Equal({"Motivo da inutilização em branco !"}, mensagens)
+    End Sub
+
+End Class
