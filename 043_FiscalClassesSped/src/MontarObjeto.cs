@@ -178,8 +178,31 @@ namespace Fiscal.ClassesSped
         #region Bloco C
         public string MontarRegistroC001(string conexao) { return Linha("C001", 0); }
 
+        // The store's NF-e (model 55) of the period, as the NF-e screen logs them in [ECF Log] ([nf-e] = 1):
+        // own issue, outbound; a cancelled note keeps only its key fields.
+        public string MontarRegistroC100(string conexao, int loja, DateTime inicio, DateTime fim)
+        {
+            StringBuilder sb = new StringBuilder();
+            DataTable notas = Consulta(conexao, "SELECT * FROM [ECF Log] WHERE [Nº Loja] = @p0 AND [DATA MOVIMENTO] BETWEEN @p1 AND @p2 AND [nf-e] = 1 ORDER BY [Num_Serie_NF], [coo]",
+                                       loja, inicio.Date, fim.Date);
+            foreach (DataRow n in notas.Rows)
+            {
+                if (Texto(n["Cancelado"]) == "S")
+                {
+                    sb.Append(Linha("C100", 1, 0, "", "55", "02", Dec(n["Num_Serie_NF"]).ToString("0"), Texto(n["coo"]), Texto(n["chave_nfe"]),
+                                    "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ""));
+                    continue;
+                }
+                decimal total = Dec(n["Total Documento"]), frete = Dec(n["Frete"]), seguro = Dec(n["Seguro"]), desconto = Dec(n["DESCONTO SUBTOTAL"]);
+                sb.Append(Linha("C100", 1, 0, Texto(n["codigo_cliente"]), "55", "00", Dec(n["Num_Serie_NF"]).ToString("0"), Texto(n["coo"]), Texto(n["chave_nfe"]),
+                                Data(n["Data/Hora Emissao"]), Data(n["DATA MOVIMENTO"]), Valor(total), "0", Valor(desconto), "0,00",
+                                Valor(total - frete - seguro + desconto), frete > 0 ? "0" : "9", Valor(frete), Valor(seguro), "0,00",
+                                Valor(n["BCICMS"]), Valor(n["ValorICMS"]), "0,00", "0,00", "0,00", Valor(n["ValorPIS"]), Valor(n["ValorCOFINS"]), "0,00", "0,00"));
+            }
+            return sb.ToString();
+        }
+
         // Model 1/1-A, model 2 and CF-e SAT documents are not kept by the ECF records this generator reads.
-        public string MontarRegistroC100(string conexao, int loja, DateTime inicio, DateTime fim) { return ""; }
         public string MontarRegistroC300(string conexao, int loja, DateTime inicio, DateTime fim) { return ""; }
         public string MontarRegistroC350(string conexao, int loja, DateTime inicio, DateTime fim) { return ""; }
         public string MontarRegistroC800(string conexao, int loja, DateTime inicio, DateTime fim) { return ""; }

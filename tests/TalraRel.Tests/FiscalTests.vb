@@ -13,6 +13,8 @@ Public Class FiscalTests
 
     Public Sub New()
         Tela.Retaguarda()
+        ' the licence's state, as a passed licence check leaves it
+        Config.ConfigEstado = "SP"
         nfceAntes = Ambiente.Consulta("SELECT [NumeroSerie_NFCe], [NumeroNotaAtual_NFCe], [AssinarXML_NFCe], [Homologacao_NFCe] FROM [NFe]").Rows(0)
     End Sub
 
@@ -61,6 +63,31 @@ Public Class FiscalTests
                 t.GetType().GetMethod("txtMotivoInutilizacao_KeyDown", Flags).Invoke(t, {Nothing, New KeyEventArgs(Keys.Enter)})
             End Sub)
         Assert.Equal({"Motivo da inutilização em branco !"}, mensagens)
+    End Sub
+
+    ' J-054-104: the SPED Fiscal file of February 2013 (report 85's screen, profile A as it
+    ' opens) holds the store's 0000 and the NF-e the screen issued that month as its C100
+    <Fact>
+    Public Sub SpedFiscalDoMesComC100()
+        Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [nf-e] = 1 AND [coo] = 93042")
+        Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [nf-e] = 1 AND [coo] = 93042")
+        Ambiente.Consulta("INSERT INTO [ECF Log] ([Nº Loja], [DATA MOVIMENTO], [Data/Hora Emissao], [nf-e], [coo], [Num_Serie_NF], [chave_nfe], [Cancelado], [codigo_cliente], [Total Documento], [Frete], [Seguro], [DESCONTO SUBTOTAL], [BCICMS], [ValorICMS], [ValorPIS], [ValorCOFINS]) " &
+                          "VALUES (1, '2013-02-14', '2013-02-14 10:30', 1, 93042, 1, '35130211222333000181550010000930421000930428', 'N', 93001, 25, 0, 0, 0, 25, 4.5, 0.41, 1.9)")
+        Dim texto As String = ""
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_SPED)(Sub() FuncoesDados.TelaGeradorSped(False, False),
+                Sub(t)
+                    CType(Membro(t, "txtDataInicio"), DevExpress.XtraEditors.DateEdit).EditValue = #2/1/2013#
+                    CType(Membro(t, "txtDataFim"), DevExpress.XtraEditors.DateEdit).EditValue = #2/28/2013#
+                    Clica(t, "btnMenuGeraTxtSped")
+                    texto = If(CType(Membro(t, "txtSped"), Control).Text, "")
+                End Sub)
+            Assert.True(texto.StartsWith("|0000|"), String.Join(" / ", mensagens))
+            Assert.Contains("|C100|1|0|93001|55|00|1|93042|35130211222333000181550010000930421000930428|14022013|14022013|25,00|", texto)
+            Assert.Contains("|9900|C100|1|", texto)
+        Finally
+            Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [nf-e] = 1 AND [coo] = 93042")
+        End Try
     End Sub
 
 End Class
