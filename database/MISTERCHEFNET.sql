@@ -5341,7 +5341,8 @@ CREATE TABLE [PEDIDOITEM_IDENTIFICADOR] (
 [Código Loja] int NULL,
 [ID_PEDIDO] varchar(50) NULL,
 [DT_RETORNO] datetime NULL,
-[SEQ_ITEM_PEDIDO] int NULL
+[SEQ_ITEM_PEDIDO] int NULL,
+[GuidNfe] varchar(50) NULL
 )
 GO
 CREATE TABLE [Pedidos Cancelados] (

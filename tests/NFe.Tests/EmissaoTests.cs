@@ -54,7 +54,7 @@ namespace NFe.Tests
         static void Limpar()
         {
             Ambiente.Consulta("DELETE FROM [NFe Transportadora] WHERE [GuidNFe] IN (SELECT [GuidNFe] FROM [ECF Log Local] WHERE [codigo_cliente] = " + Cliente + "); " +
-                "DELETE FROM [ECF Log] WHERE [GuidNfe] IN (SELECT [GuidNFe] FROM [ECF Log Local] WHERE [codigo_cliente] = " + Cliente + "); " +
+                "DELETE FROM [ECF Item Log Local] WHERE [GuidNfe] IN (SELECT [GuidNFe] FROM [ECF Log Local] WHERE [codigo_cliente] = " + Cliente + "); " +
                 "DELETE FROM [ECF Log Local] WHERE [codigo_cliente] = " + Cliente);
             Ambiente.Consulta($"DELETE FROM [Clientes] WHERE [Código Cliente] = {Cliente}; DELETE FROM [Estoque] WHERE [Código Produto] = {Produto}; " +
                 $"DELETE FROM [TipoNota] WHERE [Codigo] = {TipoNota}; DELETE FROM [TIPONF_CFOP] WHERE [ID_TIPO_NOTA] = {TipoNota}; DELETE FROM [NFe Itens] WHERE [Produto_CodigoProduto] = {Produto}; " +

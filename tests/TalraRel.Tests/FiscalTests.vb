@@ -65,6 +65,47 @@ Public Class FiscalTests
         Assert.Equal({"Motivo da inutilização em branco !"}, mensagens)
     End Sub
 
+    ' J-054-101: an NF-e the NF-e screen logged, found by its number on the query screen (as its
+    ' menu item opens it once the operator's password is taken) and cancelled from its row with
+    ' the operator's reason: the note is cancelled in the till's log and the list reloaded
+    <Fact>
+    Public Sub NFeConsultadaECancelada()
+        Const guid As String = "9a0c3e2a-0b6f-4f0e-9d6a-93043000a001"
+        Ambiente.Consulta("DELETE FROM [ECF Log Local] WHERE [nf-e] = 1 AND [coo] = 93043")
+        Ambiente.Consulta("INSERT INTO [ECF Log Local] ([Nº Loja], [DATA MOVIMENTO], [Data/Hora Emissao], [nf-e], [coo], [Num_Serie_NF], [chave_nfe], [Cancelado], [codigo_cliente], [CPF/CNPJ], [Total Documento], [GuidNFe], [TipoNota]) " &
+                          "VALUES (1, CONVERT(date, GETDATE()), GETDATE(), 1, 93043, 1, '35261211222333000181550010000930431000930439', 'N', 93001, '11444777000161', 25, '" & guid & "', 9301)")
+        Config.ConfigDataCaixa = Today.ToShortDateString()
+        Config.ConfigUsuarioNomeProvisorio = "ADMINISTRADOR"
+        Dim achadas As Integer = -1
+        Dim justificativa As New Timer With {.Interval = 200}
+        AddHandler justificativa.Tick, Sub()
+                                           For Each tela In Application.OpenForms.OfType(Of FRM_Cancelamento_NFe)().Where(Function(f) f.Visible).ToList()
+                                               CType(Membro(tela, "txtJustificativa"), TextBox).Text = "cliente desistiu da compra"
+                                               CType(Membro(tela, "btnMenuSeleciona"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                                           Next
+                                       End Sub
+        justificativa.Start()
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_Consulta_NFe)(Sub() Call New FRM_Consulta_NFe().ShowDialog(),
+                Sub(t)
+                    CType(Membro(t, "txtNumNFe"), Control).Text = "93043"
+                    CType(Membro(t, "btFiltrar"), Button).PerformClick()
+                    Dim grade = CType(Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                    achadas = grade.DataRowCount
+                    grade.FocusedRowHandle = 0
+                    t.GetType().GetMethod("GridView1_DoubleClick", Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                End Sub)
+            Assert.True(achadas = 1, String.Join(" / ", mensagens))
+            Dim nota = Ambiente.Consulta("SELECT [Cancelado], [Justificativa_Cancelamento] FROM [ECF Log Local] WHERE [nf-e] = 1 AND [coo] = 93043").Rows(0)
+            Assert.True(CStr(nota(0)) = "S", String.Join(" / ", mensagens))
+            Assert.Equal("CLIENTE DESISTIU DA COMPRA", CStr(nota(1)))
+            Assert.Contains("Nenhum registro encontrado !", mensagens)
+        Finally
+            justificativa.Dispose()
+            Ambiente.Consulta("DELETE FROM [ECF Log Local] WHERE [nf-e] = 1 AND [coo] = 93043")
+        End Try
+    End Sub
+
     ' J-054-104: the SPED Fiscal file of February 2013 (report 85's screen, profile A as it
     ' opens) holds the store's 0000 and the NF-e the screen issued that month as its C100
     <Fact>
