@@ -5146,7 +5146,9 @@ CREATE TABLE [Pedidos Compras] (
 [Nome Loja] varchar(100) NULL,
 [Qtde] decimal(18,4) NULL,
 [Dividido por] varchar(100) NULL,
-[Preço] decimal(18,4) NULL
+[Preço] decimal(18,4) NULL,
+[Código Fornecedor] int NULL,
+[Valor IPI] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Pedidos Compras Entregues] (
@@ -12650,8 +12652,10 @@ AS
 SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja) AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
 GO
 CREATE PROCEDURE [PedidoEntregueGeraNumero]
+@NewGuid varchar(50) = NULL
 AS
-SELECT * FROM [pedido]
+INSERT INTO [Numeração Pedido Entregue] ([GUID]) VALUES (@NewGuid)
+SELECT [Número Pedido Entregue] FROM [Numeração Pedido Entregue] WHERE [GUID] = @NewGuid
 GO
 CREATE PROCEDURE [PEDIDOITEM_DESCONTO_UPDATE]
 @Código int = NULL,

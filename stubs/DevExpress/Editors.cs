@@ -803,6 +803,12 @@ namespace DevExpress.XtraEditors
             }
         }
         internal override void Show(object v) => SelectedIndex = Properties.Items.ToList().FindIndex(i => Equals(i.Value, v));
+        // The text is the checked item's description (RdTipoPedido.Text = "Pedido"); setting it checks that item
+        public override string Text
+        {
+            get { int i = SelectedIndex; return i < 0 ? "" : Properties.Items.ToList()[i].Description; }
+            set => SelectedIndex = Properties.Items.ToList().FindIndex(i => i.Description == value);
+        }
     }
 
     public class XtraPanel : Panel { }

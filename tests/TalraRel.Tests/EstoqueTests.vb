@@ -1,0 +1,124 @@
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The stock and purchasing jobs of the Produtos menu (J-054-108..118), each opened as its menu
+''' item opens it, behind the licence check, on products, a supplier and orders the test seeds.
+''' </summary>
+Public Class EstoqueTests
+    Implements IDisposable
+
+    Private Const Fornecedor As String = "TESTE I31 DISTRIBUIDORA"
+    Private Const CodigoFornecedor As String = "99131"
+    Private Const Produto1 As String = "99131001"
+    Private Const Produto2 As String = "99131002"
+    Private Const Pedido As String = "931"
+
+    Public Sub New()
+        Tela.Retaguarda()
+        ' the till number a passed licence check leaves
+        Config.CaixaNumero = "1"
+        Limpa()
+        Ambiente.Consulta("INSERT INTO [Fornecedores] ([Código Fornecedor], [Nome Fornecedor], [CGC], [Estado], [Inscrição Estadual]) VALUES (" & CodigoFornecedor & ", '" & Fornecedor & "', '11222333000181', 'SP', 'ISENTO')")
+        For Each p In {Produto1, Produto2}
+            Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Grupo], [Subgrupo], [Unidade], [Unidade Compra], [Dividido por], [Preço Compra], [Preço Venda], [Quantidade Estoque], [Tributo], [Tributo Compra], [CFOP], [CST], [Redução ICMS], [IPI], [Fornecedor], [Código Fornecedor], [Plano de Contas], [Plano de Contas2]) " &
+                              "VALUES (" & p & ", 1, 'TESTE I31 PRODUTO " & Right(p, 1) & "', 'TESTE I31 GRUPO', 'TESTE I31 SUBGRUPO', 'UN', 'UN', 1, 2, 5, 5, 'F', 'F', '1102', '060', 0, 0, '" & Fornecedor & "', " & CodigoFornecedor & ", 'DESPESAS', 'MERCADORIAS')")
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Tela.Fim()
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Fornecedores] WHERE [Nome Fornecedor] = '" & Fornecedor & "'")
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
+        Ambiente.Consulta("DELETE FROM [Pedidos Compras] WHERE [Fornecedor] = '" & Fornecedor & "' OR [Nº Pedido] = " & Pedido)
+        Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] = '" & Fornecedor & "'")
+        Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] = '" & Fornecedor & "'")
+    End Sub
+
+    Private Shared Sub Escreve(ByVal o As Object, ByVal nome As String, ByVal texto As String)
+        CType(Tela.Membro(o, nome), Control).Text = texto
+    End Sub
+
+    ''' <summary>Picks an order in the pending-orders list the receipt opens modal.</summary>
+    Private Shared Function EscolhePedido(ByVal numero As String) As Timer
+        Dim relogio As New Timer With {.Interval = 150}
+        AddHandler relogio.Tick, Sub()
+                                     Dim lista = Application.OpenForms.OfType(Of FRM_Lista_Pedidos_Compras)().FirstOrDefault()
+                                     If lista Is Nothing OrElse Not lista.Visible Then Return
+                                     relogio.Stop()
+                                     Dim grade = CType(Tela.Membro(lista, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                                     For i = 0 To grade.DataRowCount - 1
+                                         If CInt(grade.GetRowCellValue(i, "Nº Pedido")) = CInt(numero) Then grade.FocusedRowHandle = i
+                                     Next
+                                     Tela.Clica(lista, "btnMenuSelecionar")
+                                 End Sub
+        relogio.Start()
+        Return relogio
+    End Function
+
+    ''' <summary>Closes the print previews the jobs show (the printed page is the stand-in's), counting them.</summary>
+    Private Shared Function FechaVisualizacoes(ByVal vistas As List(Of String)) As Timer
+        Dim relogio As New Timer With {.Interval = 150}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "PreviewForm" AndAlso x.Visible).ToList()
+                                         vistas.Add(f.Text)
+                                         f.Close()
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Return relogio
+    End Function
+
+    ' J-054-109 Produtos ▸ Entrada de Mercadoria: a pending purchase order for two products received
+    ' with its invoice raises their stock and average cost in [Estoque], records the delivery and
+    ' writes the payable; an invoice without its number is refused with the screen's message
+    <Fact>
+    Public Sub EntradaDoPedidoSomaEstoqueEGeraContaAPagar()
+        For Each linha In {New String() {Produto1, "10", "3"}, New String() {Produto2, "4", "5"}}
+            Ambiente.Consulta("INSERT INTO [Pedidos Compras] ([Nº Pedido], [Data Pedido], [Data Entrega], [Código Produto], [Produto], [Quantidade Pedido], [Quantidade Entregue], [Fornecedor], [Código Fornecedor], [Preço], [Valor], [Valor IPI], [Loja], [Grupo], [Subgrupo]) " &
+                              "VALUES (" & Pedido & ", GETDATE(), GETDATE(), " & linha(0) & ", 'TESTE I31', " & linha(1) & ", 0, '" & Fornecedor & "', " & CodigoFornecedor & ", " & linha(2) & ", " & CInt(linha(1)) * CInt(linha(2)) & ", 0, 1, 'TESTE I31 GRUPO', 'TESTE I31 SUBGRUPO')")
+        Next
+        If FuncoesDados.FRM_Compras.IsDisposed Then FuncoesDados.FRM_Compras = New FRM_Entrada_Compras
+        Dim escolhe As Timer = Nothing
+        Dim vistas As New List(Of String)
+        Dim visualizacoes = FechaVisualizacoes(vistas)
+        Dim mensagens = Tela.Abre(Of FRM_Entrada_Compras)(
+            Sub() FuncoesDados.FRM_Compras.ShowDialog(),
+            Sub(t)
+                escolhe = EscolhePedido(Pedido)
+                Tela.Clica(t, "btnMenuOperacoesPedidosPendentes")
+                Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Assert.Equal(2, grade.DataRowCount)
+                Escreve(t, "txtModeloNota", "01")
+                Escreve(t, "txtSerieNota", "1")
+                Escreve(t, "txtDataEmissao", Today.ToShortDateString())
+                Escreve(t, "txtDataEntrada", Today.ToShortDateString())
+                Escreve(t, "txtDataVencimento", Today.AddDays(30).ToShortDateString())
+                Escreve(t, "txtPlano1", "DESPESAS")
+                Escreve(t, "txtPlano2", "MERCADORIAS")
+                ' without the invoice's number the screen refuses
+                Tela.Clica(t, "btnMenuOperacoesIniciarPedido")
+                Escreve(t, "txtNumeroNotaFiscal", "4521")
+                Tela.Clica(t, "btnMenuOperacoesIniciarPedido")
+            End Sub)
+        escolhe.Dispose()
+        visualizacoes.Dispose()
+        Assert.Equal(3, mensagens.Count)
+        Assert.Equal({"Número da Nota fiscal em branco !", "Confirma lançamento do pedido de compra ?"}, mensagens.Take(2).ToArray())
+        Assert.StartsWith("Gerado nº de controle: ", mensagens(2))
+        Assert.Equal(1, vistas.Count)
+        Dim estoque = Ambiente.Consulta("SELECT [Código Produto], [Quantidade Estoque], [Preço Compra] FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") AND [Loja] = 1 ORDER BY [Código Produto]")
+        Assert.Equal({15D, 9D}, estoque.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade Estoque"))).ToArray())
+        Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Pedidos Compras] WHERE [Nº Pedido] = " & Pedido).Rows.Count)
+        Assert.Equal(2, Ambiente.Consulta("SELECT * FROM [Pedidos Compras Entregues] WHERE [Fornecedor] = '" & Fornecedor & "' AND [NF] = '4521'").Rows.Count)
+        Dim conta = Ambiente.Consulta("SELECT [Valor], [Data Vencimento], [Loja] FROM [Contas a Pagar] WHERE [Credor] = '" & Fornecedor & "'")
+        Assert.Equal(1, conta.Rows.Count)
+        Assert.Equal(50D, CDec(conta.Rows(0)("Valor")))
+        Assert.Equal(Today.AddDays(30), CDate(conta.Rows(0)("Data Vencimento")).Date)
+    End Sub
+
+End Class
