@@ -27,6 +27,11 @@ CREATE TABLE [Numeração Transferência] (
 [GUID] varchar(50) NULL
 )
 GO
+CREATE TABLE [Numeração Inventário] (
+[Código Inventario] int IDENTITY(1,1) NOT NULL,
+[GUID] varchar(50) NULL
+)
+GO
 CREATE TABLE [Numeração Pedido Entregue] (
 [Número Pedido Entregue] int IDENTITY(1,1) NOT NULL,
 [GUID] varchar(50) NULL

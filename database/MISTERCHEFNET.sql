@@ -11117,9 +11117,10 @@ AS
 SELECT * FROM [Inventario]
 GO
 CREATE PROCEDURE [InventarioGeraNumero]
-@NewGuid varchar(255) = NULL
+@NewGuid varchar(50) = NULL
 AS
-SELECT * FROM [Inventario]
+INSERT INTO [Numeração Inventário] ([GUID]) VALUES (@NewGuid)
+SELECT [Código Inventario] FROM [Numeração Inventário] WHERE [GUID] = @NewGuid
 GO
 CREATE PROCEDURE [ItensHappyHour_AtualizaDisponivel]
 @CodigoProduto varchar(255) = NULL,

@@ -37,6 +37,7 @@ Public Class EstoqueTests
         Ambiente.Consulta("DELETE FROM [Pedidos Compras] WHERE [Fornecedor] = '" & Fornecedor & "' OR [Nº Pedido] = " & Pedido)
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] = '" & Fornecedor & "'")
         Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] = '" & Fornecedor & "'")
+        Ambiente.Consulta("DELETE FROM [Inventario] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
     End Sub
 
     Private Shared Sub Escreve(ByVal o As Object, ByVal nome As String, ByVal texto As String)
@@ -119,6 +120,34 @@ Public Class EstoqueTests
         Assert.Equal(1, conta.Rows.Count)
         Assert.Equal(50D, CDec(conta.Rows(0)("Valor")))
         Assert.Equal(Today.AddDays(30), CDate(conta.Rows(0)("Data Vencimento")).Date)
+    End Sub
+
+    ' J-054-111 Produtos ▸ Inventário: the count of a group lists its products; the counted
+    ' quantities become their stock and the differences are stored under a new count number
+    <Fact>
+    Public Sub InventarioDoGrupoGravaDiferencas()
+        Dim mensagens = Tela.Abre(Of FRM_Inventario)(
+            Sub() FuncoesDados.TelaInventario(False),
+            Sub(t)
+                Escreve(t, "txtGrupo", "TESTE I31 GRUPO")
+                CType(Tela.Membro(t, "btnAdicionar"), Button).PerformClick()
+                Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Assert.Equal(2, grade.DataRowCount)
+                For i = 0 To grade.DataRowCount - 1
+                    ' the counted quantity typed in the row, which Enter recalculates
+                    grade.FocusedRowHandle = i
+                    grade.SetRowCellValue(i, "Quantidade Contada", If(CStr(grade.GetRowCellValue(i, "Código Produto")) = Produto1, 7, 3))
+                    GetType(FRM_Inventario).GetMethod("CalculaLinha", Tela.Flags).Invoke(t, {i})
+                Next
+                Tela.Clica(t, "btnMenuOperacoesGravar")
+            End Sub)
+        Assert.Equal({"Confirma o inventário e atualiza o estoque ?", "Confirma a data em que foi feito este inventário (" & Today.ToShortDateString() & ") ?"}, mensagens.ToArray())
+        Dim contagem = Ambiente.Consulta("SELECT [Código Produto], [Quantidade Contada], [Quantidade Atual], [Diferença], [Código Inventario] FROM [Inventario] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") ORDER BY [Código Produto]")
+        Assert.Equal(2, contagem.Rows.Count)
+        Assert.Equal({2D, -2D}, contagem.Rows.Cast(Of DataRow)().Select(Function(r) Decimal.Parse(CStr(r("Diferença")), Globalization.CultureInfo.InvariantCulture)).ToArray())
+        Assert.Equal(CInt(contagem.Rows(0)("Código Inventario")), CInt(contagem.Rows(1)("Código Inventario")))
+        Dim estoque = Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") AND [Loja] = 1 ORDER BY [Código Produto]")
+        Assert.Equal({7D, 3D}, estoque.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade Estoque"))).ToArray())
     End Sub
 
 End Class
