@@ -126,6 +126,8 @@ Public Class EstoqueTests
     ' quantities become their stock and the differences are stored under a new count number
     <Fact>
     Public Sub InventarioDoGrupoGravaDiferencas()
+        ' the count's printout may be previewed
+        Dim visualizacoes = FechaVisualizacoes(New List(Of String))
         Dim mensagens = Tela.Abre(Of FRM_Inventario)(
             Sub() FuncoesDados.TelaInventario(False),
             Sub(t)
@@ -141,6 +143,7 @@ Public Class EstoqueTests
                 Next
                 Tela.Clica(t, "btnMenuOperacoesGravar")
             End Sub)
+        visualizacoes.Dispose()
         Assert.Equal({"Confirma o inventário e atualiza o estoque ?", "Confirma a data em que foi feito este inventário (" & Today.ToShortDateString() & ") ?"}, mensagens.ToArray())
         Dim contagem = Ambiente.Consulta("SELECT [Código Produto], [Quantidade Contada], [Quantidade Atual], [Diferença], [Código Inventario] FROM [Inventario] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") ORDER BY [Código Produto]")
         Assert.Equal(2, contagem.Rows.Count)
