@@ -11,47 +11,46 @@ GO
 UPDATE [Configurações Controles] SET [hora_inicio_inventario_SPED] = '1900-01-01 08:00:00' WHERE [hora_inicio_inventario_SPED] IS NULL
 GO
 -- The numbers the purchase, quotation and transfer screens ask for with a new GUID: each call adds
--- a row under its GUID and returns the number the row was given
-CREATE TABLE [Numeração Compras] (
+-- a row under its GUID and returns the number the row was given (as [Inventario Numeros] does)
+CREATE TABLE [Compras Numeros] (
 [Número Pedido] int IDENTITY(1,1) NOT NULL,
-[GUID] varchar(50) NULL
+[Guid] varchar(50) NULL,
+[Data] datetime NULL
 )
 GO
-CREATE TABLE [Numeração Cotação] (
+CREATE TABLE [Cotacao Numeros] (
 [Código Cotação] int IDENTITY(1,1) NOT NULL,
-[GUID] varchar(50) NULL
+[Guid] varchar(50) NULL,
+[Data] datetime NULL
 )
 GO
-CREATE TABLE [Numeração Transferência] (
+CREATE TABLE [Transferencia Numeros] (
 [Código Transferência Estoques] int IDENTITY(1,1) NOT NULL,
-[GUID] varchar(50) NULL
+[Guid] varchar(50) NULL,
+[Data] datetime NULL
 )
 GO
-CREATE TABLE [Numeração Inventário] (
-[Código Inventario] int IDENTITY(1,1) NOT NULL,
-[GUID] varchar(50) NULL
-)
-GO
-CREATE TABLE [Numeração Pedido Entregue] (
+CREATE TABLE [Pedido Entregue Numeros] (
 [Número Pedido Entregue] int IDENTITY(1,1) NOT NULL,
-[GUID] varchar(50) NULL
+[Guid] varchar(50) NULL,
+[Data] datetime NULL
 )
 GO
 CREATE PROCEDURE [ComprasGeraNumero]
-@NewGuid varchar(50) = NULL
+@Guid varchar(50) = NULL
 AS
-INSERT INTO [Numeração Compras] ([GUID]) VALUES (@NewGuid)
-SELECT [Número Pedido] FROM [Numeração Compras] WHERE [GUID] = @NewGuid
+INSERT INTO [Compras Numeros] ([Guid], [Data]) VALUES (@Guid, GETDATE())
+SELECT [Número Pedido] FROM [Compras Numeros] WHERE [Guid] = @Guid
 GO
 CREATE PROCEDURE [CotacaoGeraNumero]
-@NewGuid varchar(50) = NULL
+@Guid varchar(50) = NULL
 AS
-INSERT INTO [Numeração Cotação] ([GUID]) VALUES (@NewGuid)
-SELECT [Código Cotação] FROM [Numeração Cotação] WHERE [GUID] = @NewGuid
+INSERT INTO [Cotacao Numeros] ([Guid], [Data]) VALUES (@Guid, GETDATE())
+SELECT [Código Cotação] FROM [Cotacao Numeros] WHERE [Guid] = @Guid
 GO
 CREATE PROCEDURE [TransferenciaGeraNumero]
-@NewGuid varchar(50) = NULL
+@Guid varchar(50) = NULL
 AS
-INSERT INTO [Numeração Transferência] ([GUID]) VALUES (@NewGuid)
-SELECT [Código Transferência Estoques] FROM [Numeração Transferência] WHERE [GUID] = @NewGuid
+INSERT INTO [Transferencia Numeros] ([Guid], [Data]) VALUES (@Guid, GETDATE())
+SELECT [Código Transferência Estoques] FROM [Transferencia Numeros] WHERE [Guid] = @Guid
 GO

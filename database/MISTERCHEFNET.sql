@@ -11117,10 +11117,9 @@ AS
 SELECT * FROM [Inventario]
 GO
 CREATE PROCEDURE [InventarioGeraNumero]
-@NewGuid varchar(50) = NULL
+@NewGuid varchar(255) = NULL
 AS
-INSERT INTO [Numeração Inventário] ([GUID]) VALUES (@NewGuid)
-SELECT [Código Inventario] FROM [Numeração Inventário] WHERE [GUID] = @NewGuid
+SELECT * FROM [Inventario]
 GO
 CREATE PROCEDURE [ItensHappyHour_AtualizaDisponivel]
 @CodigoProduto varchar(255) = NULL,
@@ -12653,10 +12652,11 @@ AS
 SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja) AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
 GO
 CREATE PROCEDURE [PedidoEntregueGeraNumero]
-@NewGuid varchar(50) = NULL
+@Guid varchar(50) = NULL
 AS
-INSERT INTO [Numeração Pedido Entregue] ([GUID]) VALUES (@NewGuid)
-SELECT [Número Pedido Entregue] FROM [Numeração Pedido Entregue] WHERE [GUID] = @NewGuid
+-- a new delivered-order number, handed to the request @Guid
+INSERT INTO [Pedido Entregue Numeros] ([Guid], [Data]) VALUES (@Guid, GETDATE())
+SELECT [Número Pedido Entregue] FROM [Pedido Entregue Numeros] WHERE [Guid] = @Guid
 GO
 CREATE PROCEDURE [PEDIDOITEM_DESCONTO_UPDATE]
 @Código int = NULL,
