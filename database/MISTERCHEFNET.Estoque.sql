@@ -54,3 +54,12 @@ AS
 INSERT INTO [Transferencia Numeros] ([Guid], [Data]) VALUES (@Guid, GETDATE())
 SELECT [Código Transferência Estoques] FROM [Transferencia Numeros] WHERE [Guid] = @Guid
 GO
+-- Automatic debit: each remittance file generated is kept whole, and its id goes back to the
+-- remittance control rows it carries
+CREATE PROCEDURE [BackupArquivoRemessa_INSERT]
+@NomeArquivo varchar(255) = NULL,
+@TextoArquivo text = NULL
+AS
+INSERT INTO [BackupArquivoRemessa] ([NomeArquivo], [TextoArquivo]) VALUES (@NomeArquivo, @TextoArquivo)
+SELECT MAX([Id]) FROM [BackupArquivoRemessa] WHERE CAST([NomeArquivo] AS varchar(255)) = @NomeArquivo
+GO

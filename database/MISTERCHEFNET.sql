@@ -2265,7 +2265,19 @@ CREATE TABLE [ControleRemessaDebitoAutomatico] (
 [DigitoConvenio] varchar(100) NULL,
 [RemessaGerada] decimal(18,4) NULL,
 [DataGeracao] datetime NULL,
-[Operador] varchar(100) NULL
+[Operador] varchar(100) NULL,
+[ID] int IDENTITY(1,1) NOT NULL,
+[CodigoLoja] int NULL,
+[TipoTaxa] int NULL,
+[ValorBruto] decimal(18,4) NULL,
+[ValorTaxa] decimal(18,4) NULL,
+[DataInicial] datetime NULL,
+[DataFinal] datetime NULL,
+[DataVencimento] datetime NULL,
+[Agencia] varchar(20) NULL,
+[ContaCorrente] varchar(20) NULL,
+[IdBackupArquivoRemessa] int NULL,
+[CodigoContaFinanceira] int NULL
 )
 GO
 CREATE TABLE [Corporation Status] (
@@ -3837,7 +3849,6 @@ CREATE TABLE [Lojas] (
 [Periodo] varchar(100) NULL,
 [DataVencimento] datetime NULL,
 [ControleRemessaDebitoAutomatico] decimal(18,4) NULL,
-[RemessaGerada] varchar(100) NULL,
 [UF] varchar(2) NULL,
 [loja_usuario] varchar(100) NULL,
 [Total Taxas] decimal(18,4) NULL,
@@ -8686,7 +8697,8 @@ CREATE PROCEDURE [Contas_Financeiras_Carrega]
 @Loja int = NULL,
 @Filtro varchar(255) = ''
 AS
-SELECT [Código Conta] AS [CodigoConta], [Nome Conta] AS [NomeConta], [Conta Corrente] AS [ContaCorrente], [DigitoVerificadorContaCorrente] AS [DigitoContaCorrente], [CodigoConvenio] AS [Convenio], [DigitoConvenio], [Codigobanco] AS [CodigoBacen]
+SELECT [Código Conta] AS [CodigoConta], [Nome Conta] AS [NomeConta], [Conta Corrente] AS [ContaCorrente], [DigitoVerificadorContaCorrente] AS [DigitoContaCorrente], [CodigoConvenio] AS [Convenio], [DigitoConvenio], [Codigobanco] AS [CodigoBacen],
+ISNULL([Conta Corrente], '') + '-' + ISNULL([DigitoVerificadorContaCorrente], '') AS [ContaCorrenteDigito], ISNULL([CodigoConvenio], '') + '-' + ISNULL([DigitoConvenio], '') AS [ConvenioDigito]
 FROM [Contas Financeiras] WHERE [Loja] = @Loja AND (ISNULL(@Filtro, '') = '' OR [Nome Conta] LIKE '%' + @Filtro + '%') ORDER BY [Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega_Grade]

@@ -30,8 +30,16 @@ Public Class FinanceiroTests
 
     Private Shared ReadOnly Ini As String = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/SelleRioNet/Sellerionet.ini")
 
+    Private Const LojaFranquia As String = "9131"
+
     Private Shared Sub Limpa()
         If IO.File.Exists(Ini) Then IO.File.Delete(Ini)
+        Ambiente.Consulta("DELETE FROM [ControleRemessaDebitoAutomatico] WHERE [CodigoLoja] = " & LojaFranquia)
+        Ambiente.Consulta("DELETE FROM [Recebimentos] WHERE [Conta Depósito] = " & Conta)
+        Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] = " & LojaFranquia)
+        Ambiente.Consulta("DELETE FROM [BancosBacen] WHERE [Codigo] = 913")
+        Ambiente.Consulta("DELETE FROM [Formas de Pagamento] WHERE [Nome Forma Pagamento] = 'DEBITO AUTOMATICO' AND [Código Forma Pagamento] = 9131")
+        Ambiente.Consulta("UPDATE [Lojas] SET [Central] = 0 WHERE [Código Loja] = 1")
         Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Operador Abertura] = 'TESTE I31'")
         Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Código Conta] = " & Conta)
         Ambiente.Consulta("DELETE FROM [Livro Caixa] WHERE [Código Conta] = " & Conta)
@@ -118,6 +126,51 @@ Public Class FinanceiroTests
         Dim mensagens = PagaPeloCalendario(controle)
         Assert.Contains("Existe caixa pendente de conciliação com data anterior a hoje, antes de efetuar o pagamento da conta concilie-o !", mensagens)
         Assert.False(CBool(Ambiente.Consulta("SELECT [Pagamento] FROM [Contas a Pagar] WHERE [N Controle] = " & controle).Rows(0)(0)))
+    End Sub
+
+    ' J-054-122 Financeiro ▸ Débito Automático: the store's royalty invoice goes into a FEBRABAN
+    ' remittance file for the chosen account (header A, detail E, file control J, trailer Z) and is marked sent
+    <Fact>
+    Public Sub RemessaDeDebitoAutomaticoTemCabecalhoDetalhesERodape()
+        ' the head office (central store) sends the franchise stores' debits
+        Ambiente.Consulta("UPDATE [Lojas] SET [Central] = 1 WHERE [Código Loja] = 1")
+        Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Nome Loja], [Razão Social], [Estado], [UF], [E-mail], [ReceberEmail]) VALUES (" & LojaFranquia & ", 'TESTE I31 FRANQUIA', 'TESTE I31 FRANQUIA LTDA', 'SP', 'SP', 'franquia@localhost', 'False')")
+        Ambiente.Consulta("INSERT INTO [BancosBacen] ([Codigo], [Descricao]) VALUES (913, 'TESTE I31 BANCO')")
+        Ambiente.Consulta("UPDATE [Contas Financeiras] SET [Codigobanco] = 913, [CodigoConvenio] = '12345', [DigitoConvenio] = '6', [DigitoVerificadorContaCorrente] = '0', [NomeFavorecido] = 'LOJA 1 LTDA', [CpfCnpj] = '11222333000181', [DebitoAutomatico] = 1 WHERE [Código Conta] = " & Conta)
+        Ambiente.Consulta("INSERT INTO [Formas de Pagamento] ([Código Forma Pagamento], [Nome Forma Pagamento], [Loja], [Conta p/ Depósito], [Plano de Contas 1], [Plano de Contas 2]) VALUES (9131, 'DEBITO AUTOMATICO', 1, " & Conta & ", 'RECEITAS', 'ROYALTIES')")
+        Dim vencimento = Today.AddDays(14)
+        Ambiente.Consulta("INSERT INTO [ControleRemessaDebitoAutomatico] ([CodigoLoja], [TipoTaxa], [ValorBruto], [ValorTaxa], [DataInicial], [DataFinal], [DataVencimento], [Agencia], [ContaCorrente], [RemessaGerada]) " &
+                          "VALUES (" & LojaFranquia & ", 1, 10000, 500, '2026-11-01', '2026-11-30', '" & vencimento.ToString("yyyy-MM-dd") & "', '4321', '99887-1', 0)")
+        Dim pasta = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Retaguarda/Remessa")
+        If IO.Directory.Exists(pasta) Then IO.Directory.Delete(pasta, True)
+        Dim escolha As Timer = Nothing
+        Dim mensagens = Tela.Abre(Of FRM_Gera_Remessa_Debito_Automatico)(
+            Sub() FuncoesDados.TelaFinanceiroDebitoAutomatico(False, False),
+            Sub(t)
+                escolha = Conduz(Of FRM_Lista_de_Itens_Cadastrados)(
+                    Sub(l)
+                        Dim contas = CType(Tela.Membro(l, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                        For i = 0 To contas.DataRowCount - 1
+                            If CInt(contas.GetRowCellValue(i, "CodigoConta")) = CInt(Conta) Then contas.FocusedRowHandle = i
+                        Next
+                        GetType(FRM_Lista_de_Itens_Cadastrados).GetMethod("GridView2_DoubleClick", Tela.Flags).Invoke(l, {contas, EventArgs.Empty})
+                    End Sub)
+                Tela.Clica(t, "btnMenuPesquisarContaFinanceira")
+                Assert.Equal(NomeConta, CType(Tela.Membro(t, "txtNomeBanco"), Control).Text)
+                Tela.Clica(t, "btnGeraArquivo")
+            End Sub)
+        escolha.Dispose()
+        Assert.Equal({"Arquivo de Remessa de Débito Automático gerado com sucesso!"}, mensagens.ToArray())
+        Dim arquivos = IO.Directory.GetFiles(pasta, "DebitoAutomatico*.rem")
+        Assert.Equal(1, arquivos.Length)
+        Dim linhas = IO.File.ReadAllLines(arquivos(0), Text.Encoding.GetEncoding("ISO8859-1"))
+        Assert.Equal({"A", "E", "J", "Z"}, linhas.Select(Function(l) l.Substring(0, 1)).ToArray())
+        Assert.True(linhas.All(Function(l) l.Length = 150), String.Join("|", linhas))
+        ' the store's branch and account, the due date and the value in cents
+        Assert.Contains("4321", linhas(1))
+        Assert.Contains(vencimento.ToString("yyyyMMdd"), linhas(1))
+        Assert.Contains("000000000050000", linhas(1))
+        Assert.True(CBool(Ambiente.Consulta("SELECT [RemessaGerada] FROM [ControleRemessaDebitoAutomatico] WHERE [CodigoLoja] = " & LojaFranquia).Rows(0)(0)))
     End Sub
 
 End Class
