@@ -13,6 +13,7 @@ Public Class EstoqueTests
     Private Const Produto1 As String = "99131001"
     Private Const Produto2 As String = "99131002"
     Private Const Pedido As String = "931"
+    Private Const EstoqueCozinha As String = "9131"
 
     Public Sub New()
         Tela.Retaguarda()
@@ -38,6 +39,9 @@ Public Class EstoqueTests
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] = '" & Fornecedor & "'")
         Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] = '" & Fornecedor & "'")
         Ambiente.Consulta("DELETE FROM [Inventario] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
+        Ambiente.Consulta("DELETE FROM [Estoque Cadastro] WHERE [Código Estoque] = " & EstoqueCozinha)
+        Ambiente.Consulta("DELETE FROM [Estoque Auxiliar] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
+        Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
     End Sub
 
     Private Shared Sub Escreve(ByVal o As Object, ByVal nome As String, ByVal texto As String)
@@ -151,6 +155,46 @@ Public Class EstoqueTests
         Assert.Equal(CInt(contagem.Rows(0)("Código Inventario")), CInt(contagem.Rows(1)("Código Inventario")))
         Dim estoque = Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") AND [Loja] = 1 ORDER BY [Código Produto]")
         Assert.Equal({7D, 3D}, estoque.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade Estoque"))).ToArray())
+    End Sub
+
+    ''' <summary>Types a product code and presses Enter, as the stock screens look it up.</summary>
+    Private Shared Sub DigitaProduto(ByVal t As Form, ByVal codigo As String)
+        Dim campo = CType(Tela.Membro(t, "txtCodigoProduto"), Control)
+        campo.Text = codigo
+        t.GetType().GetMethod("txtCodigoProduto_KeyDown", Tela.Flags).Invoke(t, {campo, New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    ' J-054-113 Produtos ▸ Transferência entre Estoques: more than the origin holds is refused; two
+    ' units go from the central stock to the kitchen's, which gets the product; both stocks and the
+    ' transfer are recorded
+    <Fact>
+    Public Sub TransferenciaEntreEstoquesMoveQuantidade()
+        Ambiente.Consulta("INSERT INTO [Estoque Cadastro] ([Código Estoque], [Nome Estoque], [Loja]) VALUES (" & EstoqueCozinha & ", 'TESTE I31 COZINHA', 1)")
+        Dim visualizacoes = FechaVisualizacoes(New List(Of String))
+        Dim mensagens = Tela.Abre(Of FRM_Transferencia_Estoques)(
+            Sub()
+                Dim frm As New FRM_Transferencia_Estoques
+                frm.ShowDialog()
+            End Sub,
+            Sub(t)
+                CType(Tela.Membro(t, "cboEstoqueDestino"), DevExpress.XtraEditors.LookUpEdit).EditValue = CDec(EstoqueCozinha)
+                DigitaProduto(t, Produto1)
+                Assert.Equal(5D, CDec(CType(Tela.Membro(t, "txtQtdeOrigem"), Control).Text))
+                ' more than the origin holds is refused
+                Escreve(t, "txtQtdeTransferencia", "9")
+                CType(Tela.Membro(t, "btnAdicionar"), Button).PerformClick()
+                Escreve(t, "txtQtdeTransferencia", "2")
+                CType(Tela.Membro(t, "btnAdicionar"), Button).PerformClick()
+                Tela.Clica(t, "btnMenuOperacoesGravar")
+            End Sub)
+        visualizacoes.Dispose()
+        Assert.Equal({"Quantidade superior ao disponível !", "Gravar esta transferência e atualizar o estoque ?"}, mensagens.ToArray())
+        Assert.Equal(3D, CDec(Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] = " & Produto1 & " AND [Loja] = 1").Rows(0)(0)))
+        Assert.Equal(2D, CDec(Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque Auxiliar] WHERE [Código Produto] = " & Produto1 & " AND [Código Estoque] = " & EstoqueCozinha).Rows(0)(0)))
+        Dim transferencia = Ambiente.Consulta("SELECT [Quantidade], [Código Estoque Origem], [Código Estoque Destino], [Código Transferencia] FROM [Transferencia Estoques] WHERE [Código Produto] = " & Produto1)
+        Assert.Equal(1, transferencia.Rows.Count)
+        Assert.Equal(2D, CDec(transferencia.Rows(0)("Quantidade")))
+        Assert.Equal(CDec(EstoqueCozinha), CDec(transferencia.Rows(0)("Código Estoque Destino")))
     End Sub
 
 End Class
