@@ -2361,7 +2361,19 @@ CREATE TABLE [ControleRemessaDebitoAutomatico] (
 [DigitoConvenio] varchar(100) NULL,
 [RemessaGerada] decimal(18,4) NULL,
 [DataGeracao] datetime NULL,
-[Operador] varchar(100) NULL
+[Operador] varchar(100) NULL,
+[ID] int IDENTITY(1,1) NOT NULL,
+[CodigoLoja] int NULL,
+[TipoTaxa] int NULL,
+[ValorBruto] decimal(18,4) NULL,
+[ValorTaxa] decimal(18,4) NULL,
+[DataInicial] datetime NULL,
+[DataFinal] datetime NULL,
+[DataVencimento] datetime NULL,
+[Agencia] varchar(20) NULL,
+[ContaCorrente] varchar(20) NULL,
+[IdBackupArquivoRemessa] int NULL,
+[CodigoContaFinanceira] int NULL
 )
 GO
 CREATE TABLE [Corporation Status] (
@@ -4068,7 +4080,6 @@ CREATE TABLE [Lojas] (
 [Periodo] varchar(100) NULL,
 [DataVencimento] datetime NULL,
 [ControleRemessaDebitoAutomatico] decimal(18,4) NULL,
-[RemessaGerada] varchar(100) NULL,
 [UF] varchar(2) NULL,
 [loja_usuario] varchar(100) NULL,
 [Total Taxas] decimal(18,4) NULL,
@@ -5426,7 +5437,9 @@ CREATE TABLE [Pedidos Compras] (
 [Nome Loja] varchar(100) NULL,
 [Qtde] decimal(18,4) NULL,
 [Dividido por] varchar(100) NULL,
-[Preço] decimal(18,4) NULL
+[Preço] decimal(18,4) NULL,
+[Código Fornecedor] int NULL,
+[Valor IPI] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Pedidos Compras Entregues] (
@@ -9173,7 +9186,8 @@ CREATE PROCEDURE [Contas_Financeiras_Carrega]
 @Loja int = NULL,
 @Filtro varchar(255) = ''
 AS
-SELECT [Código Conta] AS [CodigoConta], [Nome Conta] AS [NomeConta], [Conta Corrente] AS [ContaCorrente], [DigitoVerificadorContaCorrente] AS [DigitoContaCorrente], [CodigoConvenio] AS [Convenio], [DigitoConvenio], [Codigobanco] AS [CodigoBacen]
+SELECT [Código Conta] AS [CodigoConta], [Nome Conta] AS [NomeConta], [Conta Corrente] AS [ContaCorrente], [DigitoVerificadorContaCorrente] AS [DigitoContaCorrente], [CodigoConvenio] AS [Convenio], [DigitoConvenio], [Codigobanco] AS [CodigoBacen],
+ISNULL([Conta Corrente], '') + '-' + ISNULL([DigitoVerificadorContaCorrente], '') AS [ContaCorrenteDigito], ISNULL([CodigoConvenio], '') + '-' + ISNULL([DigitoConvenio], '') AS [ConvenioDigito]
 FROM [Contas Financeiras] WHERE [Loja] = @Loja AND (ISNULL(@Filtro, '') = '' OR [Nome Conta] LIKE '%' + @Filtro + '%') ORDER BY [Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega_Grade]
@@ -9414,7 +9428,12 @@ GO
 CREATE PROCEDURE [Contas_Pagar_Pagamento_Seleciona_Contas_Bancarias]
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the store's financial accounts a bill is paid from, with their cash-book balance (0: every store's, as the reports pass)
+SELECT CF.[Código Conta] AS [Código], CF.[Nome Conta] AS [Conta],
+(SELECT ISNULL(SUM(ISNULL(L.[Entrada], 0) - ISNULL(L.[Saida], 0)), 0) FROM [Livro Caixa] L WHERE L.[Código Conta] = CF.[Código Conta] AND L.[Loja] = CF.[Loja] AND ISNULL(L.[Deletado], 0) = 0) AS [Saldo]
+FROM [Contas Financeiras] CF
+WHERE ISNULL(@Loja, 0) = 0 OR CF.[Loja] = @Loja
+ORDER BY CF.[Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Pagar_Seleciona_Registro]
 @NumeroControle int = NULL,
@@ -13642,8 +13661,11 @@ WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS
 SELECT [Contador] FROM [pedido] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL
 GO
 CREATE PROCEDURE [PedidoEntregueGeraNumero]
+@Guid varchar(50) = NULL
 AS
-SELECT * FROM [pedido]
+-- a new delivered-order number, handed to the request @Guid
+INSERT INTO [Pedido Entregue Numeros] ([Guid], [Data]) VALUES (@Guid, GETDATE())
+SELECT [Número Pedido Entregue] FROM [Pedido Entregue Numeros] WHERE [Guid] = @Guid
 GO
 CREATE PROCEDURE [PEDIDOITEM_DESCONTO_UPDATE]
 @Código int = NULL,

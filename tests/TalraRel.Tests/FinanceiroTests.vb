@@ -1,0 +1,176 @@
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The finance jobs of the Financeiro menu (J-054-119..123), each opened as its menu item opens it,
+''' behind the licence check, on a financial account, bills and receipts the test seeds.
+''' </summary>
+Public Class FinanceiroTests
+    Implements IDisposable
+
+    Private Const Conta As String = "9131"
+    Private Const NomeConta As String = "TESTE I31 BANCO"
+    Private Const Credor As String = "TESTE I31 ENERGIA"
+
+    Public Sub New()
+        Tela.Retaguarda()
+        Config.CaixaNumero = "1"
+        ' the store works with the financial control (accounts and cash book)
+        Config.Config_Financeiro_Usar_Controle_Financeiro = True
+        Limpa()
+        Ambiente.Consulta("INSERT INTO [Contas Financeiras] ([Código Conta], [Nome Conta], [Loja], [Agencia], [Conta Corrente], [Codigobanco]) VALUES (" & Conta & ", '" & NomeConta & "', 1, '1234', '56789', 1)")
+        Ambiente.Consulta("INSERT INTO [Livro Caixa] ([Controle], [Código Conta], [Loja], [Data Lançamento], [Data Emissão], [Entrada], [Saida], [Saldo], [Histórico1], [Deletado]) VALUES (1, " & Conta & ", 1, DATEADD(day, -10, GETDATE()), DATEADD(day, -10, GETDATE()), 500, 0, 500, 'SALDO INICIAL', 0)")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Config.Config_Financeiro_Usar_Controle_Financeiro = False
+        Tela.Fim()
+    End Sub
+
+    Private Shared ReadOnly Ini As String = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/SelleRioNet/Sellerionet.ini")
+
+    Private Const LojaFranquia As String = "9131"
+
+    Private Shared Sub Limpa()
+        If IO.File.Exists(Ini) Then IO.File.Delete(Ini)
+        Ambiente.Consulta("DELETE FROM [ControleRemessaDebitoAutomatico] WHERE [CodigoLoja] = " & LojaFranquia)
+        Ambiente.Consulta("DELETE FROM [Recebimentos] WHERE [Conta Depósito] = " & Conta)
+        Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] = " & LojaFranquia)
+        Ambiente.Consulta("DELETE FROM [BancosBacen] WHERE [Codigo] = 913")
+        Ambiente.Consulta("DELETE FROM [Formas de Pagamento] WHERE [Nome Forma Pagamento] = 'DEBITO AUTOMATICO' AND [Código Forma Pagamento] = 9131")
+        Ambiente.Consulta("UPDATE [Lojas] SET [Central] = 0 WHERE [Código Loja] = 1")
+        Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Operador Abertura] = 'TESTE I31'")
+        Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Código Conta] = " & Conta)
+        Ambiente.Consulta("DELETE FROM [Livro Caixa] WHERE [Código Conta] = " & Conta)
+        Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] = '" & Credor & "'")
+    End Sub
+
+    Private Shared Sub Escreve(ByVal o As Object, ByVal nome As String, ByVal texto As String)
+        CType(Tela.Membro(o, nome), Control).Text = texto
+    End Sub
+
+    ''' <summary>Runs the steps on a screen the job opens modal over the first, once it shows.</summary>
+    Friend Shared Function Conduz(Of F As Form)(ByVal passos As Action(Of F)) As Timer
+        Dim relogio As New Timer With {.Interval = 150}
+        AddHandler relogio.Tick, Sub()
+                                     Dim tela = Application.OpenForms.OfType(Of F)().FirstOrDefault()
+                                     If tela Is Nothing OrElse Not tela.Visible Then Return
+                                     relogio.Stop()
+                                     passos(tela)
+                                 End Sub
+        relogio.Start()
+        Return relogio
+    End Function
+
+    Private Shared Function ContaDeLuz() As Integer
+        Ambiente.Consulta("INSERT INTO [Contas a Pagar] ([Loja], [Credor], [Valor], [Data Vencimento], [Data Emissão], [N Documento], [Histórico1], [Plano de Contas], [Plano de Contas2], [Pagamento], [Deletado]) " &
+                          "VALUES (1, '" & Credor & "', 80, CAST(GETDATE() AS date), CAST(GETDATE() AS date), '7788', 'CONTA DE LUZ', 'DESPESAS', 'ENERGIA', 0, 0)")
+        Return CInt(Ambiente.Consulta("SELECT [N Controle] FROM [Contas a Pagar] WHERE [Credor] = '" & Credor & "'").Rows(0)(0))
+    End Function
+
+    ''' <summary>Opens the payables calendar, lists today's bills and pays the bill from the account.</summary>
+    Private Shared Function PagaPeloCalendario(ByVal controle As Integer) As List(Of String)
+        Dim pagamento As Timer = Nothing
+        Dim mensagens = Tela.Abre(Of FRM_Calendario_Contas)(
+            Sub()
+                Dim frm As New FRM_Calendario_Contas
+                frm.ShowDialog()
+            End Sub,
+            Sub(t)
+                CType(Tela.Membro(t, "btnFiltrar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                For i = 0 To grade.DataRowCount - 1
+                    If CInt(grade.GetRowCellValue(i, "N Controle")) = controle Then grade.FocusedRowHandle = i
+                Next
+                Assert.Equal(controle, CInt(grade.GetRowCellValue(grade.FocusedRowHandle, "N Controle")))
+                pagamento = Conduz(Of FRM_Pagamento_Conta)(
+                    Sub(p)
+                        Dim contas = CType(Tela.Membro(p, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                        For i = 0 To contas.DataRowCount - 1
+                            If CInt(contas.GetRowCellValue(i, "Código")) = CInt(Conta) Then contas.FocusedRowHandle = i
+                        Next
+                        ' the account double-clicked
+                        GetType(FRM_Pagamento_Conta).GetMethod("GridView1_DoubleClick", Tela.Flags).Invoke(p, {contas, EventArgs.Empty})
+                        Escreve(p, "txtDataPagamento", Today.ToShortDateString())
+                        Tela.Clica(p, "btnPagamento")
+                    End Sub)
+                Tela.Clica(t, "btnMenuCompensar")
+            End Sub)
+        pagamento.Dispose()
+        Return mensagens
+    End Function
+
+    ' J-054-119 Financeiro ▸ Calendário Contas a Pagar: a bill due today is paid from a financial
+    ' account; it is marked paid and the payment is in the account's cash book
+    <Fact>
+    Public Sub ContaPagaPeloCalendarioEntraNoLivroCaixa()
+        ' the store pays without first reconciling earlier tills ([Financeiro] Pendencia=0)
+        IO.File.WriteAllLines(Ini, {"[Financeiro]", "Pendencia=0"})
+        Dim controle = ContaDeLuz()
+        Dim mensagens = PagaPeloCalendario(controle)
+        Assert.Equal({"Utilizar a conta (" & NomeConta & ") para realizar este pagamento ?"}, mensagens.ToArray())
+        Dim paga = Ambiente.Consulta("SELECT [Pagamento], [Valor Pagamento] FROM [Contas a Pagar] WHERE [N Controle] = " & controle)
+        Assert.True(CBool(paga.Rows(0)("Pagamento")))
+        Dim livro = Ambiente.Consulta("SELECT [Saida], [Histórico1], [N Controle] FROM [Livro Caixa] WHERE [Código Conta] = " & Conta & " AND [Saida] > 0")
+        Assert.Equal(1, livro.Rows.Count)
+        Assert.Equal(80D, CDec(livro.Rows(0)("Saida")))
+        Assert.Equal("CONTA DE LUZ", CStr(livro.Rows(0)("Histórico1")))
+    End Sub
+
+    ' A till of an earlier day not yet reconciled holds the payment back with the program's message
+    <Fact>
+    Public Sub CaixaPendenteDeConciliacaoImpedePagamento()
+        Ambiente.Consulta("INSERT INTO [Conciliação de Caixa] ([Data/Hora Abertura], [Loja], [Conciliado], [Operador Abertura]) VALUES (DATEADD(day, -3, GETDATE()), 1, 0, 'TESTE I31')")
+        Dim controle = ContaDeLuz()
+        Dim mensagens = PagaPeloCalendario(controle)
+        Assert.Contains("Existe caixa pendente de conciliação com data anterior a hoje, antes de efetuar o pagamento da conta concilie-o !", mensagens)
+        Assert.False(CBool(Ambiente.Consulta("SELECT [Pagamento] FROM [Contas a Pagar] WHERE [N Controle] = " & controle).Rows(0)(0)))
+    End Sub
+
+    ' J-054-122 Financeiro ▸ Débito Automático: the store's royalty invoice goes into a FEBRABAN
+    ' remittance file for the chosen account (header A, detail E, file control J, trailer Z) and is marked sent
+    <Fact>
+    Public Sub RemessaDeDebitoAutomaticoTemCabecalhoDetalhesERodape()
+        ' the head office (central store) sends the franchise stores' debits
+        Ambiente.Consulta("UPDATE [Lojas] SET [Central] = 1 WHERE [Código Loja] = 1")
+        Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Nome Loja], [Razão Social], [Estado], [UF], [E-mail], [ReceberEmail]) VALUES (" & LojaFranquia & ", 'TESTE I31 FRANQUIA', 'TESTE I31 FRANQUIA LTDA', 'SP', 'SP', 'franquia@localhost', 'False')")
+        Ambiente.Consulta("INSERT INTO [BancosBacen] ([Codigo], [Descricao]) VALUES (913, 'TESTE I31 BANCO')")
+        Ambiente.Consulta("UPDATE [Contas Financeiras] SET [Codigobanco] = 913, [CodigoConvenio] = '12345', [DigitoConvenio] = '6', [DigitoVerificadorContaCorrente] = '0', [NomeFavorecido] = 'LOJA 1 LTDA', [CpfCnpj] = '11222333000181', [DebitoAutomatico] = 1 WHERE [Código Conta] = " & Conta)
+        Ambiente.Consulta("INSERT INTO [Formas de Pagamento] ([Código Forma Pagamento], [Nome Forma Pagamento], [Loja], [Conta p/ Depósito], [Plano de Contas 1], [Plano de Contas 2]) VALUES (9131, 'DEBITO AUTOMATICO', 1, " & Conta & ", 'RECEITAS', 'ROYALTIES')")
+        Dim vencimento = Today.AddDays(14)
+        Ambiente.Consulta("INSERT INTO [ControleRemessaDebitoAutomatico] ([CodigoLoja], [TipoTaxa], [ValorBruto], [ValorTaxa], [DataInicial], [DataFinal], [DataVencimento], [Agencia], [ContaCorrente], [RemessaGerada]) " &
+                          "VALUES (" & LojaFranquia & ", 1, 10000, 500, '2026-11-01', '2026-11-30', '" & vencimento.ToString("yyyy-MM-dd") & "', '4321', '99887-1', 0)")
+        Dim pasta = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Retaguarda/Remessa")
+        If IO.Directory.Exists(pasta) Then IO.Directory.Delete(pasta, True)
+        Dim escolha As Timer = Nothing
+        Dim mensagens = Tela.Abre(Of FRM_Gera_Remessa_Debito_Automatico)(
+            Sub() FuncoesDados.TelaFinanceiroDebitoAutomatico(False, False),
+            Sub(t)
+                escolha = Conduz(Of FRM_Lista_de_Itens_Cadastrados)(
+                    Sub(l)
+                        Dim contas = CType(Tela.Membro(l, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                        For i = 0 To contas.DataRowCount - 1
+                            If CInt(contas.GetRowCellValue(i, "CodigoConta")) = CInt(Conta) Then contas.FocusedRowHandle = i
+                        Next
+                        GetType(FRM_Lista_de_Itens_Cadastrados).GetMethod("GridView2_DoubleClick", Tela.Flags).Invoke(l, {contas, EventArgs.Empty})
+                    End Sub)
+                Tela.Clica(t, "btnMenuPesquisarContaFinanceira")
+                Assert.Equal(NomeConta, CType(Tela.Membro(t, "txtNomeBanco"), Control).Text)
+                Tela.Clica(t, "btnGeraArquivo")
+            End Sub)
+        escolha.Dispose()
+        Assert.Equal({"Arquivo de Remessa de Débito Automático gerado com sucesso!"}, mensagens.ToArray())
+        Dim arquivos = IO.Directory.GetFiles(pasta, "DebitoAutomatico*.rem")
+        Assert.Equal(1, arquivos.Length)
+        Dim linhas = IO.File.ReadAllLines(arquivos(0), Text.Encoding.GetEncoding("ISO8859-1"))
+        Assert.Equal({"A", "E", "J", "Z"}, linhas.Select(Function(l) l.Substring(0, 1)).ToArray())
+        Assert.True(linhas.All(Function(l) l.Length = 150), String.Join("|", linhas))
+        ' the store's branch and account, the due date and the value in cents
+        Assert.Contains("4321", linhas(1))
+        Assert.Contains(vencimento.ToString("yyyyMMdd"), linhas(1))
+        Assert.Contains("000000000050000", linhas(1))
+        Assert.True(CBool(Ambiente.Consulta("SELECT [RemessaGerada] FROM [ControleRemessaDebitoAutomatico] WHERE [CodigoLoja] = " & LojaFranquia).Rows(0)(0)))
+    End Sub
+
+End Class
