@@ -75,4 +75,26 @@ chkNFe.CheckedChanged, chkNFCe.CheckedChanged, chkSAT.CheckedChanged, chkAssinad
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A double click shows the focused receipt in FRM_Visualiza_Cupons, as the daily analytic record
+    ''' (report 87) shows its receipts; without the date column, the receipt of any day.
+    ''' </summary>
+    Private Sub GridView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView1.DoubleClick
+        Try
+            If GridView1.FocusedRowHandle < 0 Then Exit Sub
+
+            Dim OBJ_FRM_Visualiza_Cupons As New FRM_Visualiza_Cupons
+            OBJ_FRM_Visualiza_Cupons.numCupom = Formata_Numerico_Dados(GridView1.GetRowCellDisplayText(GridView1.FocusedRowHandle, "Nº Cupom"))
+            ' the store column is listed only with the multi-store licence; without it, this store
+            Dim Loja As String = GridView1.GetRowCellDisplayText(GridView1.FocusedRowHandle, "Loja")
+            OBJ_FRM_Visualiza_Cupons.numLoja = If(Loja = "", ClassesDraveDex.ClasseFuncoesGerais.ConfigLoja, Formata_Numerico_Dados(Loja))
+            OBJ_FRM_Visualiza_Cupons.dataCaixa = crtData(GridView1.GetRowCellDisplayText(GridView1.FocusedRowHandle, "Data Caixa"))
+            OBJ_FRM_Visualiza_Cupons.arzTipo = "CUPONS CAIXA FECHADO"
+            OBJ_FRM_Visualiza_Cupons.ShowDialog()
+        Catch ex As Exception
+            Call ClassesDraveDex.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            Call ClassesDraveDex.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
+        End Try
+    End Sub
+
 End Class
