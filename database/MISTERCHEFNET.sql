@@ -687,7 +687,7 @@ CREATE TABLE [Clientes] (
 [Caixa] int NULL,
 [C] varchar(100) NULL,
 [Conta Corrente Assinada] varchar(100) NULL,
-[Mala Direta] varchar(100) NULL,
+[Mala Direta] bit NULL DEFAULT 0,
 [Última Visita] datetime NULL,
 [Visitas] varchar(100) NULL,
 [Pontos Acumulados] varchar(100) NULL,

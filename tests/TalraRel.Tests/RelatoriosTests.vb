@@ -368,4 +368,104 @@ Public Class RelatoriosTests
         Assert.Equal({"TESTEI32A,TESTEI32B", "TESTEI32B"}, series)
     End Sub
 
+    ' J-054-146 Relatórios ▸ Gráficos, 0006 - Vendas por Grupos: the year's sales of the store by
+    ' group (not the parts of products) drawn as the pie's slices
+    <Fact>
+    Public Sub GraficoVendasPorGrupo()
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Valor Total], [Sangria], [Repique]) VALUES (1, '2019-05-10', 93, 93246, 60, 0, 0)")
+        For Each venda In {"'TESTE I32 MASSAS', 2, 10, 0", "'TESTE I32 MASSAS', 1, 5, 1", "'TESTE I32 VINHOS', 1, 40, 0"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Grupo], [Quantidade], [Preço], [Composição], [Loja], [Data Caixa]) VALUES (993246, 'TESTE I32 PRATO', " & venda & ", 1, '2019-05-10')")
+        Next
+        Dim fatias As New Dictionary(Of String, Double)
+        Dim mensagens = Tela.Abre(Of Frm_Grafico_Geral)(
+            Sub() GetType(FRM_Abertura_Principal).GetMethod("btnMenuGraficos_Geral_ItemClick", Tela.Flags).Invoke(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FRM_Abertura_Principal)), {Nothing, Nothing}),
+            Sub(t)
+                CType(Tela.Membro(t, "cboGrafico"), DevExpress.XtraEditors.ComboBoxEdit).SelectedItem = "0006 - Vendas por Grupos"
+                CType(Tela.Membro(t, "cboAno"), DevExpress.XtraEditors.LookUpEdit).EditValue = 2019
+                CType(Tela.Membro(t, "btnFiltrar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Dim pizza = CType(Tela.Membro(t, "Grafico1"), Xceed.Chart.ChartControl).Charts(0).Series(0)
+                For i = 0 To pizza.Values.Count - 1
+                    fatias(CStr(pizza.XValues(i))) = pizza.Values.GetValueForIndex(i)
+                Next
+            End Sub)
+        Assert.Empty(mensagens)
+        Assert.Equal(20.0, fatias("TESTE I32 MASSAS"))
+        Assert.Equal(40.0, fatias("TESTE I32 VINHOS"))
+    End Sub
+
+    ''' <summary>An SMTP server on this machine that keeps what it is sent.</summary>
+    Private Shared Function ServidorSmtp(ByVal ouvinte As Net.Sockets.TcpListener, ByVal recebido As IO.StringWriter) As Threading.Thread
+        Dim t As New Threading.Thread(Sub()
+                                          Using c = ouvinte.AcceptTcpClient(), s = c.GetStream(), r As New IO.StreamReader(s), w As New IO.StreamWriter(s) With {.AutoFlush = True, .NewLine = vbCrLf}
+                                              w.WriteLine("220 localhost")
+                                              Dim dados = False
+                                              Do
+                                                  Dim linha = r.ReadLine()
+                                                  If linha Is Nothing Then Exit Do
+                                                  If dados Then
+                                                      If linha = "." Then dados = False : w.WriteLine("250 ok") Else recebido.WriteLine(linha)
+                                                  ElseIf linha.StartsWith("DATA") Then
+                                                      dados = True : w.WriteLine("354 go")
+                                                  ElseIf linha.StartsWith("QUIT") Then
+                                                      w.WriteLine("221 bye") : Exit Do
+                                                  Else
+                                                      recebido.WriteLine(linha)
+                                                      w.WriteLine("250 ok")
+                                                  End If
+                                              Loop
+                                          End Using
+                                      End Sub) With {.IsBackground = True}
+        t.Start()
+        Return t
+    End Function
+
+    ' J-054-147 Relatórios ▸ Mala Direta: the customers selected by code are marked, and Enviar
+    ' E-mail sends each the text written, with his first name in it, through the store's SMTP server
+    <Fact>
+    Public Sub MalaDiretaEnviaEmail()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [e-mail], [Deletado], [Mala Direta]) VALUES (993247, 'TESTE I32 JOANA SILVA', 1, 'joana@exemplo.com.br', 0, 0)")
+        Dim ouvinte As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        ouvinte.Start()
+        Dim recebido As New IO.StringWriter
+        Dim servidor = ServidorSmtp(ouvinte, recebido)
+        Dim ini = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/dravedex/dravedex.ini")
+        Dim original = IO.File.ReadAllText(ini)
+        IO.File.AppendAllText(ini, vbCrLf & "[Email]" & vbCrLf & "ServerPort=" & CType(ouvinte.LocalEndpoint, Net.IPEndPoint).Port & vbCrLf & "SMTPUseSSL=0" & vbCrLf)
+        Config.Config_Compras_Servidor_SMTP = "127.0.0.1"
+        Config.Config_Compras_Email = "Loja"
+        Config.Config_Compras_Usuario_SMTP = "loja@exemplo.com.br"
+        Config.Config_Compras_Senha_SMTP = "x"
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_Mala_Direta_Seleciona)(
+                Sub() GetType(FRM_Abertura_Principal).GetMethod("btnMenuRelatoriosMalaDireta_ItemClick", Tela.Flags).Invoke(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FRM_Abertura_Principal)), {Nothing, Nothing}),
+                Sub(t)
+                    CType(Tela.Membro(t, "txtCodigoClienteInicial"), Control).Text = "993247"
+                    Tela.Clica(t, "btnMenuSelecionar")
+                    Assert.Equal({"TESTE I32 JOANA SILVA"}, Coluna(t, "GridView2", "Nome Cliente"))
+                    ' the e-mail's text, in its own window
+                    Using relogio As New Timer With {.Interval = 200}
+                        AddHandler relogio.Tick, Sub()
+                                                     Dim email = Application.OpenForms.OfType(Of FRM_Mala_Direta_Email)().FirstOrDefault(Function(f) f.Visible)
+                                                     If email Is Nothing Then Return
+                                                     relogio.Stop()
+                                                     CType(Tela.Membro(email, "txtAssunto"), Control).Text = "Novidades"
+                                                     CType(Tela.Membro(email, "txtTexto"), Control).Text = "Olá [Nome Cliente], venha provar o novo cardápio."
+                                                     CType(Tela.Membro(email, "rdbPrimeiroNome"), RadioButton).Checked = True
+                                                     Tela.Clica(email, "btnMenuEnviar")
+                                                 End Sub
+                        relogio.Start()
+                        Tela.Clica(t, "btnMenuEnviarEmail")
+                    End Using
+                End Sub)
+            servidor.Join(5000)
+            Assert.Equal({"E-mails enviados com sucesso!"}, mensagens)
+            Assert.Contains("<joana@exemplo.com.br>", recebido.ToString)
+            Assert.Contains("Novidades", recebido.ToString)
+        Finally
+            ouvinte.Stop()
+            IO.File.WriteAllText(ini, original)
+            FuncoesDados.EmailAssunto = ""
+        End Try
+    End Sub
+
 End Class
