@@ -38,6 +38,7 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Pedidos Cancelados] WHERE [Nome Produto] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Comissões] WHERE [Código Vendedor] = 9932")
         Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9932")
+        Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE I32%'")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -466,6 +467,51 @@ Public Class RelatoriosTests
             IO.File.WriteAllText(ini, original)
             FuncoesDados.EmailAssunto = ""
         End Try
+    End Sub
+
+    ''' <summary>A product of the stock and its deliveries (day, quantity, bonus) by a supplier of the tests.</summary>
+    Private Shared Sub Entregas(ByVal ParamArray entregas As String())
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade Compra], [Preço]) VALUES (993216, 1, 'TESTE I32 FARINHA', 'KG', 4)")
+        For Each entrega In entregas
+            Ambiente.Consulta("INSERT INTO [Pedidos Compras Entregues] ([CÓDIGO PRODUTO], [Loja], [Grupo], [Fornecedor], [Deletado], [Data Entrega], [Quantidade Entregue], [Bonificado]) VALUES (993216, 1, 'INSUMOS', 'TESTE I32 MOINHO', 0, " & entrega & ")")
+        Next
+    End Sub
+
+    ' J-054-133 report 16, Compras de Produtos Diárias: each delivery of the period with its day,
+    ' quantity and value; not those of other days, nor bonus deliveries when only the others are asked
+    <Fact>
+    Public Sub Relatorio16ComprasDiarias()
+        Entregas("'" & Dia & "', 10, 0", "'" & Dia & "', 3, 1", "'2026-11-04', 7, 0")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasProdutosDiarias)("16",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkBonificados"), DevExpress.XtraEditors.CheckEdit).Checked = False
+                CType(Tela.Membro(t, "ChkNaoBonificados"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 FARINHA").ToList()
+                Assert.Single(linhas)
+                Assert.Equal(10D, CDec(vista.GetRowCellValue(linhas(0), "Quantidade")))
+                Assert.Equal(40D, CDec(vista.GetRowCellValue(linhas(0), "Valor")))
+                Assert.Equal("TESTE I32 MOINHO", CStr(vista.GetRowCellValue(linhas(0), "Fornecedor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-133 report 17, Preço Médio de Compras: the product delivered in the period, by supplier
+    <Fact>
+    Public Sub Relatorio17PrecoMedio()
+        Entregas("'" & Dia & "', 10, 0", "'2026-11-04', 7, 0")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasPrecoMedio)("17",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkFornecedor"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 FARINHA").ToList()
+                Assert.Single(linhas)
+                Assert.Equal("TESTE I32 MOINHO", CStr(vista.GetRowCellValue(linhas(0), "Fornecedor")))
+                Assert.Equal(4D, CDec(vista.GetRowCellValue(linhas(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
     End Sub
 
 End Class
