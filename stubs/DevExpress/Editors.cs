@@ -602,7 +602,8 @@ namespace DevExpress.XtraEditors
         public DateTime DateTime { get => EditValue is DateTime d ? d : DateTime.MinValue; set => EditValue = value; }
         public override string Text
         {
-            get => empty ? "" : picker.Text;
+            // a picker that was never shown (its panel hidden) has no text of its own: its value, formatted
+            get => empty ? "" : picker.IsHandleCreated ? picker.Text : picker.Value.ToString(picker.CustomFormat, CultureInfo.CurrentCulture);
             set { if (string.IsNullOrEmpty(value)) EditValue = null; else if (DateTime.TryParse(value, out var d)) EditValue = d; }
         }
         internal override void Show(object v)

@@ -514,4 +514,38 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' J-054-145 Relatórios ▸ Calendário de Aniversários: a day chosen in the month shown lists the
+    ' store's customers born on that day of any year, with their age, marked for the mailing
+    <Fact>
+    Public Sub CalendarioDeAniversarios()
+        Dim nascimento = New Date(1990, Date.Today.Month, 20)
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [Data Nascimento], [Mala Direta]) VALUES (993245, 'TESTE I32 ANIVERSARIANTE', 1, '" & nascimento.ToString("yyyy-MM-dd") & "', 0)")
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [Data Nascimento], [Mala Direta]) VALUES (993246, 'TESTE I32 OUTRO DIA', 1, '" & nascimento.AddDays(1).ToString("yyyy-MM-dd") & "', 0)")
+        Dim nomes As New List(Of String)
+        Dim idade As String = "", mala As Object = Nothing
+        Dim mensagens = Tela.Abre(Of FRM_Calendario_Aniversarios)(
+            Sub() GetType(FRM_Abertura_Principal).GetMethod("btnMenuRelatoriosCalendarioAniversarios_ItemClick", Tela.Flags).Invoke(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FRM_Abertura_Principal)), {Nothing, Nothing}),
+            Sub(t)
+                ' the user clicks day 20 of the month the calendar shows
+                Dim dias = Tela.Membro(Tela.Membro(t, "ControleCalendario1"), "lblDia")
+                Dim rotulos = CType(dias.GetType().BaseType.GetField("items", Tela.Flags).GetValue(dias), IEnumerable(Of KeyValuePair(Of Short, Label)))
+                GetType(Control).GetMethod("OnClick", Tela.Flags).Invoke(rotulos.Single(Function(r) r.Value.Text = "20").Value, {EventArgs.Empty})
+                ' the screen's timer loads the chosen day
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim limite = Date.Now.AddSeconds(5)
+                Do While vista.DataRowCount = 0 AndAlso Date.Now < limite
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                Loop
+                nomes.AddRange(Coluna(t, "GridView2", "Nome Cliente").Where(Function(n) n.StartsWith("TESTE I32")))
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).First(Function(i) CStr(vista.GetRowCellValue(i, "Nome Cliente")) = "TESTE I32 ANIVERSARIANTE")
+                idade = vista.GetRowCellDisplayText(linha, "Idade")
+                mala = vista.GetRowCellValue(linha, "Mala Direta")
+            End Sub)
+        Assert.Empty(mensagens)
+        Assert.Equal({"TESTE I32 ANIVERSARIANTE"}, nomes)
+        Assert.Equal(CStr(Date.Today.Year - 1990), idade)
+        Assert.True(CBool(mala))
+    End Sub
+
 End Class
