@@ -49,3 +49,268 @@ SET @Comando = @Comando + N' ISNULL([Deletado], 0) = 0 AND [Pedidos Compras Entr
 SET @Comando = @Comando + N' GROUP BY ' + @Colunas + N' ORDER BY [Nome Produto]'
 EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
 GO
+CREATE PROCEDURE [Proc_Rel_15_CompraProdutos]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Fornecedor bit = 0,
+@Bonificados bit = 0,
+@NaoBonificados bit = 0,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 15: the quantity and value of each product delivered in the period (by supplier with @Fornecedor),
+-- as the screen's own query reads them; only bonus deliveries or only the others when one of the two is checked
+DECLARE @Colunas nvarchar(1000)
+DECLARE @Comando nvarchar(4000)
+SET @Colunas = N'[Pedidos Compras Entregues].[Código Produto], [Nome Produto], [Unidade Compra], [Pedidos Compras Entregues].[Grupo], [Pedidos Compras Entregues].[Subgrupo]'
+IF @Fornecedor = 1 SET @Colunas = @Colunas + N', [Pedidos Compras Entregues].[Fornecedor]'
+SET @Comando = N'SELECT ' + REPLACE(@Colunas, N'[Nome Produto]', N'ISNULL([Nome Produto], ''PRODUTO DELETADO'') AS [Nome Produto]')
+SET @Comando = @Comando + N', SUM([Pedidos Compras Entregues].[Quantidade Entregue]) AS [Quantidade], SUM([Pedidos Compras Entregues].[Quantidade Entregue] * [Preço]) AS [Valor]'
+SET @Comando = @Comando + N' FROM [Pedidos Compras Entregues] LEFT OUTER JOIN [Estoque] ON [Pedidos Compras Entregues].[Código Produto] = [Estoque].[Código Produto] AND [Pedidos Compras Entregues].[Loja] = [Estoque].[Loja] WHERE'
+IF @Bonificados = 1 AND @NaoBonificados = 0 SET @Comando = @Comando + N' [Bonificado] = 1 AND'
+IF @Bonificados = 0 AND @NaoBonificados = 1 SET @Comando = @Comando + N' ISNULL([Bonificado], 0) = 0 AND'
+SET @Comando = @Comando + N' ISNULL([Deletado], 0) = 0 AND [Pedidos Compras Entregues].[Data Entrega] >= @Inicio AND [Pedidos Compras Entregues].[Data Entrega] < DATEADD(day, 1, @Fim) AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
+SET @Comando = @Comando + N' GROUP BY ' + @Colunas + N' ORDER BY [Nome Produto]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO
+CREATE PROCEDURE [Proc_Rel_18_CompraMensalFornecedor]
+@Bonificados bit = 0,
+@NaoBonificados bit = 0,
+@Ano int = NULL,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 18: each supplier's deliveries of the year by month and in all, as the screen's own query sums
+-- their [Valor]; only bonus deliveries or only the others when one of the two is checked;
+-- @SelecaoLojas: the screen's store condition on R (e.g. (R.Loja =1))
+DECLARE @Comando nvarchar(4000)
+DECLARE @Mes int
+SET @Comando = N'SELECT R.[Fornecedor]'
+SET @Mes = 1
+WHILE @Mes <= 12
+BEGIN
+    SET @Comando = @Comando + N', SUM(CASE WHEN MONTH(R.[Data Entrega]) = ' + CAST(@Mes AS nvarchar(2)) + N' THEN R.[Valor] ELSE 0 END) AS [' +
+        CASE @Mes WHEN 1 THEN N'Jan' WHEN 2 THEN N'Fev' WHEN 3 THEN N'Mar' WHEN 4 THEN N'Abr' WHEN 5 THEN N'Mai' WHEN 6 THEN N'Jun'
+        WHEN 7 THEN N'Jul' WHEN 8 THEN N'Ago' WHEN 9 THEN N'Set' WHEN 10 THEN N'Out' WHEN 11 THEN N'Nov' ELSE N'Dez' END + N']'
+    SET @Mes = @Mes + 1
+END
+SET @Comando = @Comando + N', SUM(R.[Valor]) AS [Total] FROM [Pedidos Compras Entregues] R WHERE ISNULL(R.[Deletado], 0) = 0'
+IF @Bonificados = 1 AND @NaoBonificados = 0 SET @Comando = @Comando + N' AND R.[Bonificado] = 1'
+IF @Bonificados = 0 AND @NaoBonificados = 1 SET @Comando = @Comando + N' AND ISNULL(R.[Bonificado], 0) = 0'
+SET @Comando = @Comando + N' AND R.[Valor] > 0 AND YEAR(R.[Data Entrega]) = @AnoFiltro AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
+SET @Comando = @Comando + N' GROUP BY R.[Fornecedor] ORDER BY R.[Fornecedor]'
+EXEC sp_executesql @Comando, N'@AnoFiltro int', @Ano
+GO
+CREATE PROCEDURE [Proc_Rel_19_ComprasMensaisFornecedores]
+@Bonificados bit = 0,
+@NaoBonificados bit = 0,
+@Ano int = NULL,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 19: each product's deliveries of the year by store, month and in all, as the screen's own query
+-- sums their [Valor]; only bonus deliveries or only the others when one of the two is checked;
+-- @SelecaoLojas: the screen's store condition on R (e.g. (R.Loja =1))
+DECLARE @Comando nvarchar(4000)
+DECLARE @Mes int
+SET @Comando = N'SELECT R.[Loja], R.[Código Produto], [Estoque].[Nome Produto], R.[Grupo], R.[Subgrupo]'
+SET @Mes = 1
+WHILE @Mes <= 12
+BEGIN
+    SET @Comando = @Comando + N', SUM(CASE WHEN MONTH(R.[Data Entrega]) = ' + CAST(@Mes AS nvarchar(2)) + N' THEN R.[Valor] ELSE 0 END) AS [' +
+        CASE @Mes WHEN 1 THEN N'Jan' WHEN 2 THEN N'Fev' WHEN 3 THEN N'Mar' WHEN 4 THEN N'Abr' WHEN 5 THEN N'Mai' WHEN 6 THEN N'Jun'
+        WHEN 7 THEN N'Jul' WHEN 8 THEN N'Ago' WHEN 9 THEN N'Set' WHEN 10 THEN N'Out' WHEN 11 THEN N'Nov' ELSE N'Dez' END + N']'
+    SET @Mes = @Mes + 1
+END
+SET @Comando = @Comando + N', SUM(R.[Valor]) AS [Total] FROM [Pedidos Compras Entregues] R'
+SET @Comando = @Comando + N' LEFT OUTER JOIN [Estoque] ON R.[Código Produto] = [Estoque].[Código Produto] AND R.[Loja] = [Estoque].[Loja] WHERE ISNULL(R.[Deletado], 0) = 0'
+IF @Bonificados = 1 AND @NaoBonificados = 0 SET @Comando = @Comando + N' AND R.[Bonificado] = 1'
+IF @Bonificados = 0 AND @NaoBonificados = 1 SET @Comando = @Comando + N' AND ISNULL(R.[Bonificado], 0) = 0'
+SET @Comando = @Comando + N' AND R.[Valor] > 0 AND YEAR(R.[Data Entrega]) = @AnoFiltro AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
+SET @Comando = @Comando + N' GROUP BY R.[Loja], R.[Código Produto], [Estoque].[Nome Produto], R.[Grupo], R.[Subgrupo] ORDER BY [Estoque].[Nome Produto]'
+EXEC sp_executesql @Comando, N'@AnoFiltro int', @Ano
+GO
+CREATE PROCEDURE [Proc_Rel_49_FaturamentoPeriodo]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Loja bit = 0,
+@Caixa bit = 0,
+@ContraVale bit = 0,
+@Assinada bit = 0,
+@Cortesias bit = 0,
+@Sangria bit = 0,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 49: the takings of the till days of the period by shift (Período 1, 2, 3) and in all, by day (and
+-- store, till), as the screen's query in 055 reads [Recebimentos]: contra vales, signed tabs and courtesies
+-- only when their box is checked, cash drops never, and with @Sangria the drops of each shift taken off;
+-- @SelecaoLojas: the screen's store condition (e.g. (Loja = 1))
+DECLARE @Colunas nvarchar(1000)
+DECLARE @Comando nvarchar(4000)
+DECLARE @Tipos nvarchar(1000)
+DECLARE @Periodo int
+SET @Colunas = N'[Data Caixa]'
+IF @Loja = 1 SET @Colunas = @Colunas + N', [Loja]'
+IF @Caixa = 1 SET @Colunas = @Colunas + N', [Nº Caixa]'
+SET @Tipos = N'[Tipo Pagamento] <> ''SANGRIA DINHEIRO'''
+IF @ContraVale = 0 SET @Tipos = @Tipos + N' AND [Tipo Pagamento] <> ''CONTRA VALE'''
+IF @Assinada = 0 SET @Tipos = @Tipos + N' AND [Tipo Pagamento] <> ''ASSINADA'''
+IF @Cortesias = 0 SET @Tipos = @Tipos + N' AND [Tipo Pagamento] <> ''CORTESIA'''
+SET @Comando = N'SELECT ' + @Colunas
+SET @Periodo = 1
+WHILE @Periodo <= 3
+BEGIN
+    SET @Comando = @Comando + N', SUM(CASE WHEN ' + @Tipos + N' AND [Período] = ''' + CAST(@Periodo AS nvarchar(1)) + N''' THEN [Valor Total] END)'
+    IF @Sangria = 1 SET @Comando = @Comando + N' - ISNULL(SUM(CASE WHEN [Tipo Pagamento] = ''SANGRIA DINHEIRO'' AND [Período] = ''' + CAST(@Periodo AS nvarchar(1)) + N''' THEN [Valor Total] END), 0)'
+    SET @Comando = @Comando + N' AS [' + CAST(@Periodo AS nvarchar(1)) + N']'
+    SET @Periodo = @Periodo + 1
+END
+SET @Comando = @Comando + N', SUM(CASE WHEN ' + @Tipos + N' THEN [Valor Total] END)'
+IF @Sangria = 1 SET @Comando = @Comando + N' - ISNULL(SUM(CASE WHEN [Tipo Pagamento] = ''SANGRIA DINHEIRO'' THEN [Valor Total] END), 0)'
+SET @Comando = @Comando + N' AS [Total] FROM [Recebimentos] WHERE [Data Caixa] >= @Inicio AND [Data Caixa] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
+SET @Comando = @Comando + N' GROUP BY ' + @Colunas + N' HAVING SUM(CASE WHEN ' + @Tipos + N' THEN 1 ELSE 0 END) > 0 ORDER BY ' + @Colunas
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO
+CREATE PROCEDURE [Proc_Rel_75_DescidaProduto]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Loja bit = 0,
+@Fornecedor bit = 0,
+@Grupo bit = 0,
+@Subgrupo bit = 0,
+@Percentual1 decimal(18,4) = 0,
+@Percentual2 decimal(18,4) = 0,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 75: what to bring down of each product, as the screen's own query reads the items sold (not the
+-- composed ones) in the till days of the period: the quantity, its cost ([Preço Compra] by [Dividido por])
+-- and the quantity grown by each of the two percentages; @SelecaoLojas: the screen's store condition
+DECLARE @Colunas nvarchar(1000)
+DECLARE @Comando nvarchar(4000)
+SET @Colunas = N'[Código Produto], [Nome Produto], [Unidade]'
+IF @Loja = 1 SET @Colunas = @Colunas + N', [Loja]'
+IF @Fornecedor = 1 SET @Colunas = @Colunas + N', [Fornecedor]'
+IF @Grupo = 1 SET @Colunas = @Colunas + N', [Grupo]'
+IF @Subgrupo = 1 SET @Colunas = @Colunas + N', [Subgrupo]'
+SET @Comando = N'SELECT ' + @Colunas + N', SUM([Quantidade]) AS [Quantidade], SUM([Quantidade] * ([Preço Compra] / [Dividido por])) AS [Valor]'
+SET @Comando = @Comando + N', SUM([Quantidade]) + ((SUM([Quantidade]) / 100) * @P1) AS [Percentual1], SUM([Quantidade]) + ((SUM([Quantidade]) / 100) * @P2) AS [Percentual2]'
+SET @Comando = @Comando + N' FROM [Produto] WHERE ISNULL([Composto], 0) = 0 AND [Data Caixa] >= @Inicio AND [Data Caixa] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
+SET @Comando = @Comando + N' GROUP BY ' + @Colunas + N' ORDER BY [Nome Produto]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime, @P1 decimal(18,4), @P2 decimal(18,4)', @DataInicio, @DataFim, @Percentual1, @Percentual2
+GO
+CREATE PROCEDURE [Proc_Rel_69_TransferenciaProdutos]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 69: the products moved between tables in the till days of the period, with their value, as the
+-- screen's query in 055 reads [Transferencia Mesa] (the name from the stock when the transfer has none);
+-- @SelecaoLojas: the screen's store condition on T (e.g. (T.Loja =1))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT (T.[Preço] * T.[Quantidade]) AS [Total], ISNULL(T.[Nome Produto], E.[Nome Produto]) AS [Nome Produto],'
+SET @Comando = @Comando + N' T.[Código Produto], T.[Quantidade], T.[Preço], T.[Loja], T.[Data Caixa]'
+SET @Comando = @Comando + N' FROM [Transferencia Mesa] T LEFT OUTER JOIN [Estoque] E ON T.[Código Produto] = E.[Código Produto] AND T.[Loja] = E.[Loja]'
+SET @Comando = @Comando + N' WHERE T.[Data Caixa] >= @Inicio AND T.[Data Caixa] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
+SET @Comando = @Comando + N' ORDER BY T.[Data Caixa]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO
+CREATE PROCEDURE [Relatorio_Diferenca_Caixa]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Loja int = NULL
+AS
+-- report 44: the store's register differences of the period by day, shift, till, operator, closing and payment
+-- type, with what the system held and what was counted, as the screen's query in 055 joins them
+SELECT D.[Loja], D.[Data Caixa], D.[Período], D.[Nº Caixa], D.[Operador], D.[Nº Fechamento], D.[Tipo Pagamento],
+SUM(C.[Valor Banco Dados]) AS [VlrSistema], SUM(C.[Valor Apurado]) AS [VlrApurado], SUM(D.[Diferença]) AS [Diferença]
+FROM [Diferenças de Caixa] D INNER JOIN [Conciliação de Caixa] C ON C.[Loja] = D.[Loja] AND C.[Nº Caixa] = D.[Nº Caixa]
+AND C.[Tipo Pagamento] = D.[Tipo Pagamento] AND C.[Nº Fechamento] = D.[Nº Fechamento] AND C.[Período] = D.[Período]
+WHERE D.[Data Caixa] >= @DataInicio AND D.[Data Caixa] <= @DataFim AND D.[Loja] = @Loja
+GROUP BY D.[Loja], D.[Data Caixa], D.[Período], D.[Nº Caixa], D.[Operador], D.[Nº Fechamento], D.[Tipo Pagamento]
+ORDER BY D.[Data Caixa], D.[Período], D.[Nº Caixa]
+GO
+CREATE PROCEDURE [Proc_Rel_40_SaidaAlmoxarifado]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Loja bit = 0,
+@Saida bit = 0,
+@Operador bit = 0,
+@Grupo bit = 0,
+@Subgrupo bit = 0,
+@Motivo bit = 0,
+@Data bit = 0,
+@PrecoUn bit = 0,
+@ProdutoComposto bit = 0,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 40: the storeroom issues of the period, quantity and value of each product by the columns checked,
+-- as the screen's query in 055 reads [Transferencia Estoques]; with @ProdutoComposto the issues of composed
+-- products instead of their parts; @SelecaoLojas: the screen's store condition on T (e.g. (T.Loja =1))
+DECLARE @Colunas nvarchar(1000)
+DECLARE @Comando nvarchar(4000)
+SET @Colunas = N''
+IF @Loja = 1 SET @Colunas = @Colunas + N'T.[Loja], '
+IF @Saida = 1 SET @Colunas = @Colunas + N'T.[Código Transferencia], '
+IF @Operador = 1 SET @Colunas = @Colunas + N'T.[Operador], '
+IF @Grupo = 1 SET @Colunas = @Colunas + N'E.[Grupo], '
+IF @Subgrupo = 1 SET @Colunas = @Colunas + N'E.[Subgrupo], '
+IF @Motivo = 1 SET @Colunas = @Colunas + N'T.[Motivo], '
+IF @Data = 1 SET @Colunas = @Colunas + N'T.[Data], '
+IF @PrecoUn = 1 SET @Colunas = @Colunas + N'T.[Preço], '
+SET @Colunas = @Colunas + N'T.[Código Produto], E.[Nome Produto], E.[Unidade]'
+SET @Comando = N'SELECT ' + @Colunas + N', SUM(T.[Quantidade]) AS [Quantidade], SUM(T.[Valor]) AS [Valor]'
+SET @Comando = @Comando + N' FROM [Transferencia Estoques] T LEFT OUTER JOIN [Estoque] E ON T.[Código Produto] = E.[Código Produto] AND T.[Loja] = E.[Loja]'
+SET @Comando = @Comando + N' WHERE T.[Data] >= @Inicio AND T.[Data] < DATEADD(day, 1, @Fim) AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
+IF @ProdutoComposto = 0 SET @Comando = @Comando + N' AND T.[Almoxarifado] = 1'
+ELSE SET @Comando = @Comando + N' AND ((T.[Almoxarifado] = 1 AND ISNULL(T.[Parte Composto], 0) = 0) OR T.[Almoxarifado Composto] = 1)'
+SET @Comando = @Comando + N' GROUP BY ' + @Colunas + N' ORDER BY E.[Nome Produto]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO
+CREATE PROCEDURE [Proc_Rel_53_ProducaoPerdasProd]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Perda bit = 0,
+@Loja bit = 0,
+@Producao bit = 0,
+@Operador bit = 0,
+@Grupo bit = 0,
+@Subgrupo bit = 0,
+@Data bit = 0,
+@PrecoUn bit = 0,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 53: the production of the period (processed stock movements), quantity and value of each product by
+-- the columns checked, and with @Perda its losses and what remains, as the screen's query in 055 reads
+-- [Transferencia Estoques]; @SelecaoLojas: the screen's store condition on T (e.g. (T.Loja =1))
+DECLARE @Colunas nvarchar(1000)
+DECLARE @Comando nvarchar(4000)
+SET @Colunas = N''
+IF @Loja = 1 SET @Colunas = @Colunas + N'T.[Loja], '
+IF @Producao = 1 SET @Colunas = @Colunas + N'T.[Código Transferencia], '
+IF @Operador = 1 SET @Colunas = @Colunas + N'T.[Operador], '
+IF @Grupo = 1 SET @Colunas = @Colunas + N'E.[Grupo], '
+IF @Subgrupo = 1 SET @Colunas = @Colunas + N'E.[Subgrupo], '
+IF @Data = 1 SET @Colunas = @Colunas + N'T.[Data], '
+IF @PrecoUn = 1 SET @Colunas = @Colunas + N'T.[Preço], '
+SET @Colunas = @Colunas + N'T.[Código Produto], E.[Nome Produto], E.[Unidade]'
+SET @Comando = N'SELECT ' + @Colunas + N', SUM(T.[Quantidade]) AS [Quantidade], SUM(T.[Valor]) AS [Valor]'
+IF @Perda = 1 SET @Comando = @Comando + N', SUM(T.[Perdas]) AS [Perdas], SUM(T.[Quantidade]) - SUM(T.[Perdas]) AS [Diferença], SUM(T.[Perdas] * T.[Preço]) AS [Valor Perda], SUM(T.[Valor]) - SUM(T.[Perdas] * T.[Preço]) AS [Valor Diferença]'
+SET @Comando = @Comando + N' FROM [Transferencia Estoques] T LEFT OUTER JOIN [Estoque] E ON T.[Código Produto] = E.[Código Produto] AND T.[Loja] = E.[Loja]'
+SET @Comando = @Comando + N' WHERE T.[Data] >= @Inicio AND T.[Data] < DATEADD(day, 1, @Fim) AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1') + N' AND T.[Processamento] = 1'
+SET @Comando = @Comando + N' GROUP BY ' + @Colunas + N' ORDER BY E.[Nome Produto]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO
+CREATE PROCEDURE [Proc_Rel_80_ComodatoConsignacaoAtraso]
+@Loja int = NULL
+AS
+-- report 80: the store's loaned and consigned items (note types 2 and 3) of orders not cancelled whose
+-- return date has passed and that were not returned, with their identifier and days late, as the screen's
+-- own query reads them
+SELECT CASE I.[ID_TIPO_NOTA] WHEN 2 THEN 'Comodato' WHEN 3 THEN 'Consignação' END AS [MODALIDADE],
+I.[Código Produto] AS [COD_PRODUTO], P.[ID_PEDIDO] AS [COD_PEDIDO], I.[Nome Produto] AS [NM_PRODUTO],
+PRI.[COD_IDENT] AS [COD_IDENTIFICACAO], DATEDIFF(DAY, P.[DT_RETORNO_PREVISTO], GETDATE()) AS [QTD_DIAS_ATRASO]
+FROM [pedido_item] I
+INNER JOIN [pedido] P ON P.[ID_PEDIDO] = I.[ID_PEDIDO] AND P.[Código Loja] = I.[Loja]
+LEFT JOIN [PEDIDOITEM_IDENTIFICADOR] PID ON PID.[ID_PEDIDO] = P.[ID_PEDIDO] AND PID.[Código Loja] = P.[Código Loja] AND PID.[SEQ_ITEM_PEDIDO] = I.[SEQ_ITEM_PEDIDO]
+LEFT JOIN [PRODUTO_NUMIDENT] PRI ON PRI.[ID_IDENT] = PID.[Id_Identificacao]
+WHERE P.[DT_RETORNO_PREVISTO] < GETDATE() AND P.[STATUS] <> 9 AND P.[DT_RETORNO] IS NULL
+AND I.[ID_TIPO_NOTA] IN (2, 3) AND P.[Código Loja] = @Loja
+ORDER BY [QTD_DIAS_ATRASO] DESC
+GO

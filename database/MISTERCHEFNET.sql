@@ -4859,6 +4859,7 @@ CREATE TABLE [pedido] (
 [DT_CRIACAO] datetime NULL,
 [DT_ENTREGA] datetime NULL,
 [DT_RETORNO_PREVISTO] datetime NULL,
+[DT_RETORNO] datetime NULL,
 [DescontoSocioTorcedor] decimal(18,4) NULL,
 [ENT_BAIRRO] varchar(100) NULL,
 [ENT_CEP] varchar(10) NULL,

@@ -13,6 +13,8 @@
 #include <sys/stat.h>
 #include <sys/statvfs.h>
 #include <sys/time.h>
+#include <sys/syscall.h>
+#include <strings.h>
 #include <unistd.h>
 #include <utime.h>
 
@@ -20,6 +22,13 @@
 
 static const char *map_path(const char *path, char *buf)
 {
+    /* Mono's Process.Start strips the drive letter of the program it starts (C:\Ms\X\x.exe comes
+       as /Ms/X/x.exe): such a path that is not there is C:/Ms/... under the working folder */
+    if (path && strncasecmp(path, "/ms/", 4) == 0 && syscall(SYS_faccessat, AT_FDCWD, path, F_OK, 0) != 0
+        && strlen(path) < 4090) {
+        strcpy(buf, "C:"); strcpy(buf + 2, path);
+        return buf;
+    }
     if (!path || !strchr(path, '\\')) return path;
     size_t n = strlen(path);
     if (n >= 4096) return path;

@@ -39,6 +39,11 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Comissões] WHERE [Código Vendedor] = 9932")
         Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9932")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Recebimentos] WHERE [Nº Caixa] = 9332")
+        Ambiente.Consulta("DELETE FROM [Transferencia Mesa] WHERE [Nome Produto] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Diferenças de Caixa] WHERE [Nº Caixa] = 9332")
+        Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Nº Caixa] = 9332")
+        Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Operador] LIKE 'TESTE I32%'")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -469,11 +474,11 @@ Public Class RelatoriosTests
         End Try
     End Sub
 
-    ''' <summary>A product of the stock and its deliveries (day, quantity, bonus) by a supplier of the tests.</summary>
+    ''' <summary>A product of the stock and its deliveries (day, quantity, bonus, value) by a supplier of the tests.</summary>
     Private Shared Sub Entregas(ByVal ParamArray entregas As String())
         Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade Compra], [Preço]) VALUES (993216, 1, 'TESTE I32 FARINHA', 'KG', 4)")
         For Each entrega In entregas
-            Ambiente.Consulta("INSERT INTO [Pedidos Compras Entregues] ([CÓDIGO PRODUTO], [Loja], [Grupo], [Fornecedor], [Deletado], [Data Entrega], [Quantidade Entregue], [Bonificado]) VALUES (993216, 1, 'INSUMOS', 'TESTE I32 MOINHO', 0, " & entrega & ")")
+            Ambiente.Consulta("INSERT INTO [Pedidos Compras Entregues] ([CÓDIGO PRODUTO], [Loja], [Grupo], [Fornecedor], [Deletado], [Data Entrega], [Quantidade Entregue], [Bonificado], [Valor]) VALUES (993216, 1, 'INSUMOS', 'TESTE I32 MOINHO', 0, " & entrega & ")")
         Next
     End Sub
 
@@ -481,7 +486,7 @@ Public Class RelatoriosTests
     ' quantity and value; not those of other days, nor bonus deliveries when only the others are asked
     <Fact>
     Public Sub Relatorio16ComprasDiarias()
-        Entregas("'" & Dia & "', 10, 0", "'" & Dia & "', 3, 1", "'2026-11-04', 7, 0")
+        Entregas("'" & Dia & "', 10, 0, 40", "'" & Dia & "', 3, 1, 12", "'2026-11-04', 7, 0, 28")
         Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasProdutosDiarias)("16",
             Sub(t)
                 CType(Tela.Membro(t, "ChkBonificados"), DevExpress.XtraEditors.CheckEdit).Checked = False
@@ -500,7 +505,7 @@ Public Class RelatoriosTests
     ' J-054-133 report 17, Preço Médio de Compras: the product delivered in the period, by supplier
     <Fact>
     Public Sub Relatorio17PrecoMedio()
-        Entregas("'" & Dia & "', 10, 0", "'2026-11-04', 7, 0")
+        Entregas("'" & Dia & "', 10, 0, 40", "'2026-11-04', 7, 0, 28")
         Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasPrecoMedio)("17",
             Sub(t)
                 CType(Tela.Membro(t, "ChkFornecedor"), DevExpress.XtraEditors.CheckEdit).Checked = True
@@ -546,6 +551,253 @@ Public Class RelatoriosTests
         Assert.Equal({"TESTE I32 ANIVERSARIANTE"}, nomes)
         Assert.Equal(CStr(Date.Today.Year - 1990), idade)
         Assert.True(CBool(mala))
+    End Sub
+
+    ' J-054-148 Relatórios ▸ Meus Relatórios (with the report builder's licence): starts 045's
+    ' GeradorDeRelatorios.exe from C:\Ms\DraveDex\Uteis with the operator on its command line
+    <Fact>
+    Public Sub MeusRelatoriosIniciaOGerador()
+        Dim uteis = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/dravedex/Uteis")
+        Dim gerador = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(RelatoriosTests).Assembly.CodeBase).LocalPath), "../../../../045_GeradorDeRelatorios/src/bin/Debug"))
+        ' the exe with its libraries, as ./start places it
+        IO.Directory.CreateDirectory(uteis)
+        For Each arquivo In IO.Directory.GetFiles(gerador)
+            Dim destino = IO.Path.Combine(uteis, IO.Path.GetFileName(arquivo))
+            If Not IO.File.Exists(destino) Then symlink(arquivo, destino)
+        Next
+        Licenca_Gerador_Relatorio = True
+        ' its libraries are found as ./start finds them (MONO_PATH: Mono probes no folder named with C:)
+        Environment.SetEnvironmentVariable("MONO_PATH", gerador)
+        Dim mensagens As New List(Of String)
+        Dim iniciado As Process = Nothing
+        Using caixas As New Timer With {.Interval = 150}
+            AddHandler caixas.Tick, Sub()
+                                        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                            mensagens.Add(CStr(Tela.Membro(f, "msgbox_text")))
+                                            f.Close()
+                                        Next
+                                    End Sub
+            caixas.Start()
+            GetType(FRM_Abertura_Principal).GetMethod("btnMenuMeusRelatoriosGerador_ItemClick", Tela.Flags).Invoke(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FRM_Abertura_Principal)), {Nothing, Nothing})
+        End Using
+        Try
+            Dim limite = Date.Now.AddSeconds(10)
+            Do While iniciado Is Nothing AndAlso Date.Now < limite
+                iniciado = Process.GetProcesses().FirstOrDefault(Function(p) LinhaDeComando(p.Id).Contains("GeradorDeRelatorios.exe"))
+                Threading.Thread.Sleep(100)
+            Loop
+            Assert.Empty(mensagens)
+            Assert.NotNull(iniciado)
+            Dim linha = LinhaDeComando(iniciado.Id)
+            Assert.Contains("C:\Ms\DraveDex\Uteis\GeradorDeRelatorios.exe", linha)
+            Assert.Contains(" 1 ADMINISTRADOR ", linha.Replace(ChrW(0), " "))
+        Finally
+            Licenca_Gerador_Relatorio = False
+            Environment.SetEnvironmentVariable("MONO_PATH", Nothing)
+            ' the builder, started alone, stops at its own checks; it is ended here if it has not
+            Try
+                If iniciado IsNot Nothing Then iniciado.Kill()
+            Catch ex As InvalidOperationException
+            End Try
+        End Try
+    End Sub
+
+    Private Shared Function LinhaDeComando(ByVal processo As Integer) As String
+        Try
+            Return IO.File.ReadAllText("/proc/" & processo & "/cmdline")
+        Catch ex As Exception
+            Return ""
+        End Try
+    End Function
+
+    Private Declare Function symlink Lib "libc" (ByVal alvo As String, ByVal link As String) As Integer
+
+    ' J-054-133 report 15, Compras de Produtos: by supplier, the quantity and value each product was
+    ' delivered in the period, bonus deliveries left out when only the others are asked
+    <Fact>
+    Public Sub Relatorio15ComprasDeProdutos()
+        Entregas("'" & Dia & "', 10, 0, 40", "'" & Dia & "', 5, 0, 20", "'" & Dia & "', 3, 1, 12", "'2026-11-04', 7, 0, 28")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasProdutos)("15",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkFornecedor"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "ChkBonificados"), DevExpress.XtraEditors.CheckEdit).Checked = False
+                CType(Tela.Membro(t, "ChkNaoBonificados"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 FARINHA").ToList()
+                Assert.Single(linhas)
+                Assert.Equal("TESTE I32 MOINHO", CStr(vista.GetRowCellValue(linhas(0), "Fornecedor")))
+                Assert.Equal(15D, CDec(vista.GetRowCellValue(linhas(0), "Quantidade")))
+                Assert.Equal(60D, CDec(vista.GetRowCellValue(linhas(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ''' <summary>Sets the year of a monthly report and presses Filtrar.</summary>
+    Private Shared Sub FiltraAno(ByVal t As Form, ByVal ano As Integer)
+        CType(Tela.Membro(t, "txtDataInicio"), NumericUpDown).Value = ano
+        CType(Tela.Membro(t, "btFiltrar"), Button).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ' J-054-133 report 18, Compras Mensais de Fornecedores: the supplier's deliveries of the year
+    ' in the columns of their months, with the year's total
+    <Fact>
+    Public Sub Relatorio18ComprasMensaisDoFornecedor()
+        Entregas("'2026-03-10', 10, 0, 40", "'2026-03-20', 5, 1, 20", "'2026-11-04', 7, 0, 28", "'2025-03-10', 1, 0, 99")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasFornecedoresMensal)("18",
+            Sub(t)
+                FiltraAno(t, 2026)
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Fornecedor")) = "TESTE I32 MOINHO")
+                Assert.Equal(60D, CDec(vista.GetRowCellValue(linha, "Mar")))
+                Assert.Equal(28D, CDec(vista.GetRowCellValue(linha, "Nov")))
+                Assert.Equal(0D, CDec(vista.GetRowCellValue(linha, "Jan")))
+                Assert.Equal(88D, CDec(vista.GetRowCellValue(linha, "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-133 report 19, Compras Mensais de Produtos: the product's deliveries of the year by month
+    <Fact>
+    Public Sub Relatorio19ComprasMensaisDoProduto()
+        Entregas("'2026-03-10', 10, 0, 40", "'2026-11-04', 7, 0, 28", "'2025-03-10', 1, 0, 99")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasProdutosMensal)("19",
+            Sub(t)
+                FiltraAno(t, 2026)
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 FARINHA")
+                Assert.Equal(40D, CDec(vista.GetRowCellValue(linha, "Mar")))
+                Assert.Equal(28D, CDec(vista.GetRowCellValue(linha, "Nov")))
+                Assert.Equal(68D, CDec(vista.GetRowCellValue(linha, "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-126 report 49, Faturamento por Período: by day and till, the takings of each shift and in
+    ' all; courtesies left out, and with Sangria the shift's cash drops taken off
+    <Fact>
+    Public Sub Relatorio49FaturamentoPorTurno()
+        For Each recebimento In {"'1', 'DINHEIRO', 50", "'3', 'CARTAO', 30", "'3', 'SANGRIA DINHEIRO', 10", "'2', 'CORTESIA', 20"}
+            Ambiente.Consulta("INSERT INTO [Recebimentos] ([Loja], [Data Caixa], [Nº Caixa], [Período], [Tipo Pagamento], [Valor Total]) VALUES (1, '" & Dia & "', 9332, " & recebimento & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Faturamento_Periodo)("49",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkCaixa"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "chkSangria"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CInt(vista.GetRowCellValue(i, "Nº Caixa")) = 9332)
+                Assert.Equal(50D, CDec(vista.GetRowCellValue(linha, "1")))
+                Assert.Equal(DBNull.Value, vista.GetRowCellValue(linha, "2"))
+                Assert.Equal(20D, CDec(vista.GetRowCellValue(linha, "3")))
+                Assert.Equal(70D, CDec(vista.GetRowCellValue(linha, "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-124 report 75, Descida de Produtos: the quantity of each product sold in the period (not
+    ' the composed ones), its cost by the purchase unit, and the quantity grown by each percentage
+    <Fact>
+    Public Sub Relatorio75DescidaDeProdutos()
+        For Each venda In {"4, 0", "6, 0", "5, 1"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Unidade], [Quantidade], [Preço Compra], [Dividido por], [Composto], [Loja], [Data Caixa]) VALUES (993275, 'TESTE I32 CARNE', 'KG', " & venda.Split(","c)(0) & ", 30, '2', " & venda.Split(","c)(1) & ", 1, '" & Dia & "')")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioDescidaProdutos)("75",
+            Sub(t)
+                CType(Tela.Membro(t, "txtPercentual1"), Control).Text = "10"
+                CType(Tela.Membro(t, "txtPercentual2"), Control).Text = "50"
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 CARNE")
+                Assert.Equal(10D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
+                Assert.Equal(150D, CDec(vista.GetRowCellValue(linha, "Valor")))
+                Assert.Equal(11D, CDec(vista.GetRowCellValue(linha, "Percentual1")))
+                Assert.Equal(15D, CDec(vista.GetRowCellValue(linha, "Percentual2")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-135 report 69, Transferência de Produtos: the products moved between tables in the
+    ' period, with their value; not those of another day
+    <Fact>
+    Public Sub Relatorio69TransferenciaDeProdutos()
+        Ambiente.Consulta("INSERT INTO [Transferencia Mesa] ([Quantidade], [Preço], [Nome Produto], [Código Produto], [Loja], [Data Caixa]) VALUES (2, 7.5, 'TESTE I32 REFRIGERANTE', 993269, 1, '" & Dia & "')")
+        Ambiente.Consulta("INSERT INTO [Transferencia Mesa] ([Quantidade], [Preço], [Nome Produto], [Código Produto], [Loja], [Data Caixa]) VALUES (1, 7.5, 'TESTE I32 REFRIGERANTE', 993269, 1, '2026-11-04')")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Transferencia_Produtos)("69",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 REFRIGERANTE").ToList()
+                Assert.Single(linhas)
+                Assert.Equal(15D, CDec(vista.GetRowCellValue(linhas(0), "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-138 report 44, Diferenças de Caixa: the store's register differences of the period, with
+    ' what the system held and what was counted at the closing
+    <Fact>
+    Public Sub Relatorio44DiferencasDeCaixa()
+        Ambiente.Consulta("INSERT INTO [Conciliação de Caixa] ([Loja], [Período], [Nº Fechamento], [Nº Caixa], [Valor Banco Dados], [Valor Apurado], [Tipo Pagamento]) VALUES (1, 'NOITE', 9344, 9332, 100, 95, '1')")
+        Ambiente.Consulta("INSERT INTO [Diferenças de Caixa] ([Loja], [Data Caixa], [Período], [Nº Caixa], [Operador], [Nº Fechamento], [Tipo Pagamento], [Diferença]) VALUES (1, '" & Dia & "', 'NOITE', 9332, 'TESTE I32 CAIXA', 9344, 1, -5)")
+        Ambiente.Consulta("INSERT INTO [Diferenças de Caixa] ([Loja], [Data Caixa], [Período], [Nº Caixa], [Operador], [Nº Fechamento], [Tipo Pagamento], [Diferença]) VALUES (1, '2026-11-04', 'NOITE', 9332, 'TESTE I32 CAIXA', 9344, 1, -7)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Diferencas_Caixa)("44",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CInt(vista.GetRowCellValue(i, "Nº Caixa")) = 9332).ToList()
+                Assert.Single(linhas)
+                Assert.Equal(100D, CDec(vista.GetRowCellValue(linhas(0), "VlrSistema")))
+                Assert.Equal(95D, CDec(vista.GetRowCellValue(linhas(0), "VlrApurado")))
+                Assert.Equal(-5D, CDec(vista.GetRowCellValue(linhas(0), "Diferença")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-135 report 40, Saída de Almoxarifado: the storeroom issues of the period by product, with
+    ' the operator and reason; not the other stock movements
+    <Fact>
+    Public Sub Relatorio40SaidaDeAlmoxarifado()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade]) VALUES (993240, 1, 'TESTE I32 OLEO', 'LT')")
+        For Each saida In {"1, 2, 16", "1, 1, 8", "0, 5, 40"}
+            Ambiente.Consulta("INSERT INTO [Transferencia Estoques] ([Almoxarifado], [Código Produto], [Loja], [Data], [Operador], [Motivo], [Quantidade], [Valor], [Parte Composto], [Almoxarifado Composto]) VALUES (" & saida.Split(","c)(0) & ", 993240, 1, '" & Dia & " 10:00:00', 'TESTE I32 ESTOQUISTA', 'COZINHA', " & saida.Split(","c)(1) & ", " & saida.Split(","c)(2) & ", 0, 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Saida_Almoxarifado)("40",
+            Sub(t)
+                CType(Tela.Membro(t, "chkOperador"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "chkMotivo"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 OLEO")
+                Assert.Equal("TESTE I32 ESTOQUISTA", CStr(vista.GetRowCellValue(linha, "Operador")))
+                Assert.Equal("COZINHA", CStr(vista.GetRowCellValue(linha, "Motivo")))
+                Assert.Equal(3D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
+                Assert.Equal(24D, CDec(vista.GetRowCellValue(linha, "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-135 report 53, Produção e Perdas: the period's production of a product (processed stock
+    ' movements only) with its losses, what remains and their values
+    <Fact>
+    Public Sub Relatorio53ProducaoEPerdas()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade]) VALUES (993253, 1, 'TESTE I32 MASSA FRESCA', 'KG')")
+        For Each producao In {"1, 10, 50, '2'", "0, 4, 20, '0'"}
+            Ambiente.Consulta("INSERT INTO [Transferencia Estoques] ([Processamento], [Código Produto], [Loja], [Data], [Operador], [Quantidade], [Valor], [Preço], [Perdas]) VALUES (" & producao.Split(","c)(0) & ", 993253, 1, '" & Dia & " 09:00:00', 'TESTE I32 COZINHEIRO', " & producao.Split(","c)(1) & ", " & producao.Split(","c)(2) & ", 5, " & producao.Split(","c)(3) & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Producao)("53",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkPerda"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 MASSA FRESCA")
+                Assert.Equal(10D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
+                Assert.Equal(8D, CDec(vista.GetRowCellValue(linha, "Diferença")))
+                Assert.Equal(10D, CDec(vista.GetRowCellValue(linha, "Valor Perda")))
+                Assert.Equal(40D, CDec(vista.GetRowCellValue(linha, "Valor Diferença")))
+            End Sub)
+        Assert.Empty(mensagens)
     End Sub
 
 End Class
