@@ -44,6 +44,8 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Diferenças de Caixa] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Operador] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [pedido] WHERE [ID_PEDIDO] BETWEEN 993280 AND 993282")
+        Ambiente.Consulta("DELETE FROM [pedido_item] WHERE [ID_PEDIDO] BETWEEN 993280 AND 993282")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -796,6 +798,27 @@ Public Class RelatoriosTests
                 Assert.Equal(8D, CDec(vista.GetRowCellValue(linha, "Diferença")))
                 Assert.Equal(10D, CDec(vista.GetRowCellValue(linha, "Valor Perda")))
                 Assert.Equal(40D, CDec(vista.GetRowCellValue(linha, "Valor Diferença")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-137 report 80, Comodato/Consignação em Atraso: the store's loaned item whose return date
+    ' has passed, with its days late; not one returned, nor one sold
+    <Fact>
+    Public Sub Relatorio80ComodatoEmAtraso()
+        For Each pedido In {"993280, NULL, 2, 'TESTE I32 CADEIRA'", "993281, '2026-11-02', 2, 'TESTE I32 MESA'", "993282, NULL, 1, 'TESTE I32 TOALHA'"}
+            Dim campos = pedido.Split(","c)
+            Ambiente.Consulta("INSERT INTO [pedido] ([ID_PEDIDO], [Código Loja], [STATUS], [DT_RETORNO_PREVISTO], [DT_RETORNO]) VALUES (" & campos(0) & ", 1, 1, '2026-11-01'," & campos(1) & ")")
+            Ambiente.Consulta("INSERT INTO [pedido_item] ([ID_PEDIDO], [Loja], [ID_TIPO_NOTA], [SEQ_ITEM_PEDIDO], [Código Produto], [Nome Produto]) VALUES (" & campos(0) & ", 1," & campos(2) & ", 1, " & campos(0) & "," & campos(3) & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Comodato_Consignacao_Atraso)("80",
+            Sub(t)
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "NM_PRODUTO")).StartsWith("TESTE I32")).ToList()
+                Assert.Single(linhas)
+                Assert.Equal("TESTE I32 CADEIRA", CStr(vista.GetRowCellValue(linhas(0), "NM_PRODUTO")))
+                Assert.Equal("Comodato", CStr(vista.GetRowCellValue(linhas(0), "MODALIDADE")))
+                Assert.Equal(CInt((Date.Today - New Date(2026, 11, 1)).TotalDays), CInt(vista.GetRowCellValue(linhas(0), "QTD_DIAS_ATRASO")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
