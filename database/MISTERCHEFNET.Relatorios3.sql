@@ -314,3 +314,95 @@ WHERE P.[DT_RETORNO_PREVISTO] < GETDATE() AND P.[STATUS] <> 9 AND P.[DT_RETORNO]
 AND I.[ID_TIPO_NOTA] IN (2, 3) AND P.[Código Loja] = @Loja
 ORDER BY [QTD_DIAS_ATRASO] DESC
 GO
+CREATE PROCEDURE [Proc_Rel_61_TotalRefeicaoEmpregados]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Loja bit = 0,
+@Grupo bit = 0,
+@Data bit = 0,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 61: the meals (products, not their parts) sold between the two moments to each company's employees
+-- (the customer's [Nome Empresa]), by store, group and day when checked, as the screen's own query reads them;
+-- @SelecaoLojas: the screen's store condition on P (e.g. (P.Loja =1))
+DECLARE @Colunas nvarchar(1000)
+DECLARE @Comando nvarchar(4000)
+SET @Colunas = N''
+IF @Loja = 1 SET @Colunas = @Colunas + N'P.[Loja], '
+IF @Grupo = 1 SET @Colunas = @Colunas + N'P.[Grupo], '
+SET @Comando = N'SELECT ' + @Colunas
+IF @Data = 1 SET @Comando = @Comando + N'P.[Data Caixa], DAY(P.[Data/Hora Venda]) AS [Dia], MONTH(P.[Data/Hora Venda]) AS [Mes], YEAR(P.[Data/Hora Venda]) AS [Ano], '
+SET @Comando = @Comando + N'C.[Nome Empresa], P.[Código Produto], P.[Nome Produto], SUM(P.[Quantidade]) AS [Quantidade]'
+SET @Comando = @Comando + N' FROM [Produto] P LEFT OUTER JOIN [Clientes] C ON P.[Código Cliente] = C.[Código Cliente] AND P.[Loja Cliente] = C.[Loja]'
+SET @Comando = @Comando + N' WHERE P.[Data/Hora Venda] >= @Inicio AND P.[Data/Hora Venda] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1') + N' AND ISNULL(P.[Composição], 0) = 0'
+SET @Comando = @Comando + N' GROUP BY ' + @Colunas
+IF @Data = 1 SET @Comando = @Comando + N'P.[Data Caixa], DAY(P.[Data/Hora Venda]), MONTH(P.[Data/Hora Venda]), YEAR(P.[Data/Hora Venda]), '
+SET @Comando = @Comando + N'C.[Nome Empresa], P.[Código Produto], P.[Nome Produto] ORDER BY C.[Nome Empresa], P.[Nome Produto]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO
+CREATE PROCEDURE [Proc_Rel_71_ConsumoCliente]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Telefone bit = 0,
+@Visitas bit = 0,
+@UltimaVisita bit = 0,
+@Pontos bit = 0,
+@Loja bit = 0,
+@Setor bit = 0,
+@DataCaixa bit = 0,
+@Periodo bit = 0,
+@Caixa bit = 0,
+@Grupo bit = 0,
+@Subgrupo bit = 0,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 71: the products (not their parts) each customer consumed in the till days of the period, quantity
+-- and value, with the customer's and the sale's columns checked, as the screen's own query reads them;
+-- @SelecaoLojas: the screen's store condition on C (e.g. (C.[Loja] = 1))
+DECLARE @Colunas nvarchar(1000)
+DECLARE @Comando nvarchar(4000)
+SET @Colunas = N'C.[Código Cliente], L.[Nome Cliente], C.[Loja Cliente], '
+IF @Telefone = 1 SET @Colunas = @Colunas + N'L.[Telefone], '
+IF @Visitas = 1 SET @Colunas = @Colunas + N'L.[Visitas], '
+IF @UltimaVisita = 1 SET @Colunas = @Colunas + N'L.[Última Visita], '
+IF @Pontos = 1 SET @Colunas = @Colunas + N'L.[Pontos], '
+IF @Loja = 1 SET @Colunas = @Colunas + N'C.[Loja], '
+IF @Setor = 1 SET @Colunas = @Colunas + N'C.[Setor], '
+IF @DataCaixa = 1 SET @Colunas = @Colunas + N'C.[Data Caixa], '
+IF @Periodo = 1 SET @Colunas = @Colunas + N'C.[Período], '
+IF @Caixa = 1 SET @Colunas = @Colunas + N'C.[Nº Caixa], '
+IF @Grupo = 1 SET @Colunas = @Colunas + N'C.[Grupo], '
+IF @Subgrupo = 1 SET @Colunas = @Colunas + N'C.[Subgrupo], '
+SET @Colunas = @Colunas + N'C.[Código Produto], C.[Nome Produto]'
+SET @Comando = N'SELECT ' + @Colunas + N', SUM(C.[Quantidade]) AS [Quantidade], SUM(C.[Quantidade] * C.[Preço]) AS [Valor], C.[Unidade]'
+SET @Comando = @Comando + N' FROM [Produto] C INNER JOIN [Clientes] L ON C.[Código Cliente] = L.[Código Cliente] AND C.[Loja Cliente] = L.[Loja]'
+SET @Comando = @Comando + N' WHERE C.[Data Caixa] >= @Inicio AND C.[Data Caixa] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1') + N' AND ISNULL(C.[Composição], 0) = 0'
+SET @Comando = @Comando + N' GROUP BY ' + @Colunas + N', C.[Unidade] ORDER BY L.[Nome Cliente], C.[Nome Produto]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO
+CREATE PROCEDURE [Proc_Rel_13_GastosInsumos]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Grupo bit = 0,
+@Subgrupo bit = 0,
+@Fornecedor bit = 0,
+@Loja bit = 0,
+@SemCortesias bit = 0,
+@Lojas varchar(4000) = NULL
+AS
+-- report 13: the ingredients spent (the parts of the products sold) in the till days of the period, quantity
+-- and cost ([Preço Compra] by [Dividido por]), by the columns checked, as the screen's query in 055 reads
+-- them; @SemCortesias leaves courtesies out; @Lojas: the chosen stores, separated by commas
+DECLARE @Colunas nvarchar(1000)
+DECLARE @Comando nvarchar(4000)
+SET @Colunas = N'[Código Produto], [Nome Produto], [Unidade]'
+IF @Loja = 1 SET @Colunas = @Colunas + N', [Loja]'
+IF @Fornecedor = 1 SET @Colunas = @Colunas + N', [Fornecedor]'
+IF @Grupo = 1 SET @Colunas = @Colunas + N', [Grupo]'
+IF @Subgrupo = 1 SET @Colunas = @Colunas + N', [Subgrupo]'
+SET @Comando = N'SELECT ' + @Colunas + N', SUM([Quantidade]) AS [Quantidade], SUM([Quantidade] * ([Preço Compra] / [Dividido por])) AS [Valor] FROM [Produto] WHERE [Composição] = 1'
+IF @SemCortesias = 1 SET @Comando = @Comando + N' AND ISNULL([Cortesia], 0) = 0'
+SET @Comando = @Comando + N' AND [Data Caixa] >= @Inicio AND [Data Caixa] <= @Fim AND CHARINDEX('','' + CAST([Loja] AS varchar(20)) + '','', '','' + @ListaLojas + '','') > 0'
+SET @Comando = @Comando + N' GROUP BY ' + @Colunas + N' ORDER BY [Nome Produto]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime, @ListaLojas varchar(4000)', @DataInicio, @DataFim, @Lojas
+GO

@@ -20,6 +20,7 @@ Public Class RelatoriosTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Licenca_Multilojas = False
+        Config.Config_Geral_Sodexho = False
         Licenca_Office = False
         Limpa()
     End Sub
@@ -819,6 +820,72 @@ Public Class RelatoriosTests
                 Assert.Equal("TESTE I32 CADEIRA", CStr(vista.GetRowCellValue(linhas(0), "NM_PRODUTO")))
                 Assert.Equal("Comodato", CStr(vista.GetRowCellValue(linhas(0), "MODALIDADE")))
                 Assert.Equal(CInt((Date.Today - New Date(2026, 11, 1)).TotalDays), CInt(vista.GetRowCellValue(linhas(0), "QTD_DIAS_ATRASO")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-140 report 61, Total de Refeições por Empregados: the meals sold in the period to the
+    ' employees of each company (the customer's company), by day
+    <Fact>
+    Public Sub Relatorio61RefeicoesPorEmpresa()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [Nome Empresa]) VALUES (993261, 'TESTE I32 FUNCIONARIO', 1, 'TESTE I32 EMPRESA')")
+        For Each venda In {"2, '" & Dia & " 12:10:00'", "1, '" & Dia & " 13:00:00'", "4, '2026-11-04 12:00:00'"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Composição], [Código Cliente], [Loja Cliente], [Data/Hora Venda]) VALUES (993261, 'TESTE I32 REFEICAO', " & venda.Split(","c)(0) & ", 20, 1, '" & Dia & "', 0, 993261, 1," & venda.Split(","c)(1) & ")")
+        Next
+        ' listed for the stores set up for company meals
+        Config.Config_Geral_Sodexho = True
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Produto_Vendido_Data)("61",
+            Sub(t)
+                CType(Tela.Membro(t, "txtHoraInicio"), DevExpress.XtraEditors.TimeEdit).DateTime = CDate(Dia)
+                CType(Tela.Membro(t, "txtHoraFim"), DevExpress.XtraEditors.TimeEdit).DateTime = CDate(Dia).AddSeconds(86399)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 REFEICAO")
+                Assert.Equal("TESTE I32 EMPRESA", CStr(vista.GetRowCellValue(linha, "Nome Empresa")))
+                Assert.Equal(3D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-136 report 71, Produtos por Cliente: what each customer consumed in the period, with his
+    ' phone; not the parts of products, nor other days
+    <Fact>
+    Public Sub Relatorio71ConsumoPorCliente()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [Telefone]) VALUES (993271, 'TESTE I32 CONSUMIDOR', 1, '5555-7171')")
+        For Each venda In {"2, 0, '" & Dia & "'", "1, 1, '" & Dia & "'", "3, 0, '2026-11-04'"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Unidade], [Quantidade], [Composição], [Data Caixa], [Preço], [Loja], [Código Cliente], [Loja Cliente]) VALUES (993271, 'TESTE I32 PIZZA GRANDE', 'UN', " & venda & ", 30, 1, 993271, 1)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Produtos_Clientes)("71",
+            Sub(t)
+                CType(Tela.Membro(t, "chkTelefone"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Cliente")) = "TESTE I32 CONSUMIDOR")
+                Assert.Equal("TESTE I32 PIZZA GRANDE", CStr(vista.GetRowCellValue(linha, "Nome Produto")))
+                Assert.Equal("5555-7171", CStr(vista.GetRowCellValue(linha, "Telefone")))
+                Assert.Equal(2D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-132 report 13, Gastos com Insumos: the ingredients spent in the period (the parts of the
+    ' products sold), quantity and cost by the purchase unit; courtesies left out when asked
+    <Fact>
+    Public Sub Relatorio13GastosComInsumos()
+        For Each parte In {"3, 0", "1, 1"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Unidade], [Quantidade], [Cortesia], [Preço Compra], [Dividido por], [Composição], [Loja], [Data Caixa]) VALUES (993213, 'TESTE I32 QUEIJO', 'KG', " & parte & ", 12, '4', 1, 1, '" & Dia & "')")
+        Next
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Unidade], [Quantidade], [Cortesia], [Preço Compra], [Dividido por], [Composição], [Loja], [Data Caixa]) VALUES (993214, 'TESTE I32 PIZZA MUSSARELA', 'UN', 1, 0, 12, '1', 0, 1, '" & Dia & "')")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutosInsumos)("13",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkCortesias"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim nomes = Coluna(t, "GridView2", "Nome Produto")
+                Assert.DoesNotContain("TESTE I32 PIZZA MUSSARELA", nomes)
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 QUEIJO")
+                Assert.Equal(3D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
+                Assert.Equal(9D, CDec(vista.GetRowCellValue(linha, "Valor")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
