@@ -406,3 +406,38 @@ SET @Comando = @Comando + N' AND [Data Caixa] >= @Inicio AND [Data Caixa] <= @Fi
 SET @Comando = @Comando + N' GROUP BY ' + @Colunas + N' ORDER BY [Nome Produto]'
 EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime, @ListaLojas varchar(4000)', @DataInicio, @DataFim, @Lojas
 GO
+CREATE PROCEDURE [Proc_Rel_73_TaxaFranquia]
+@MesInicio int = NULL,
+@MesFim int = NULL,
+@Ano int = NULL,
+@Portugues bit = 0,
+@Dolar decimal(18,4) = 1,
+@Royalties decimal(18,4) = 0,
+@TaxaBase decimal(18,4) = 1,
+@CIDE decimal(18,4) = 0,
+@IOF decimal(18,4) = 0,
+@IR decimal(18,4) = 0,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 73: each store's daily gross sales (products, not their parts) of the months of the year, in reais and
+-- in dollars, with the royalties due on them, their tax base, CIDE, IOF and IR and the net royalties, as the
+-- screen's own query computes them (the rates already as fractions); month and weekday names in Portuguese
+-- with @Portugues; @SelecaoLojas: the screen's store condition (e.g. (Loja =1))
+DECLARE @Comando nvarchar(4000)
+DECLARE @Bruto nvarchar(200)
+DECLARE @Royalty nvarchar(400)
+DECLARE @Base nvarchar(400)
+IF @Portugues = 1 SET LANGUAGE 'Português (Brasil)'
+SET @Bruto = N'SUM([Quantidade] * [Preço])'
+SET @Royalty = N'(' + @Bruto + N' / @D) * @R'
+SET @Base = N'(' + @Royalty + N') / @T'
+SET @Comando = N'SELECT [Loja], YEAR([Data Caixa]) AS [Ano], UPPER(DATENAME(m, [Data Caixa])) AS [Mês], DAY([Data Caixa]) AS [Dia], UPPER(DATENAME(dw, [Data Caixa])) AS [Dia Semana],'
+SET @Comando = @Comando + N' ROUND(' + @Bruto + N', 2) AS [Gross sales (R$)], ROUND(' + @Bruto + N' / @D, 2) AS [Gross sales (US$)], ROUND(' + @Royalty + N', 2) AS [Royalties],'
+SET @Comando = @Comando + N' ROUND(' + @Base + N', 2) AS [Tax base], ROUND(' + @Base + N' * @C, 2) AS [CIDE], ROUND(' + @Base + N' * @O, 2) AS [IOF], ROUND(' + @Base + N' * @I, 2) AS [IR],'
+SET @Comando = @Comando + N' ROUND(' + @Base + N' * (@C + @O + @I), 2) AS [Income Taxes], ROUND(' + @Royalty + N' - ' + @Base + N' * (@C + @O + @I), 2) AS [Net Royaltie]'
+SET @Comando = @Comando + N' FROM [Produto] WHERE ISNULL([Composição], 0) = 0 AND YEAR([Data Caixa]) = @A AND MONTH([Data Caixa]) >= @M1 AND MONTH([Data Caixa]) <= @M2 AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
+SET @Comando = @Comando + N' GROUP BY [Loja], YEAR([Data Caixa]), MONTH([Data Caixa]), UPPER(DATENAME(m, [Data Caixa])), DAY([Data Caixa]), UPPER(DATENAME(dw, [Data Caixa]))'
+SET @Comando = @Comando + N' ORDER BY [Loja], YEAR([Data Caixa]), MONTH([Data Caixa]), DAY([Data Caixa])'
+EXEC sp_executesql @Comando, N'@A int, @M1 int, @M2 int, @D decimal(18,4), @R decimal(18,4), @T decimal(18,4), @C decimal(18,4), @O decimal(18,4), @I decimal(18,4)',
+    @Ano, @MesInicio, @MesFim, @Dolar, @Royalties, @TaxaBase, @CIDE, @IOF, @IR
+GO

@@ -21,6 +21,7 @@ Public Class RelatoriosTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Licenca_Multilojas = False
         Config.Config_Geral_Sodexho = False
+        FuncoesDados.Licenca_Grupo_Multiloja = ""
         Licenca_Office = False
         Limpa()
     End Sub
@@ -886,6 +887,34 @@ Public Class RelatoriosTests
                 Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 QUEIJO")
                 Assert.Equal(3D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
                 Assert.Equal(9D, CDec(vista.GetRowCellValue(linha, "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-130 report 73, Royalties (listed for the franchise group it was made for): a store's daily
+    ' sales of the chosen months in reais and dollars, the royalties due and their taxes
+    <Fact>
+    Public Sub Relatorio73RoyaltiesDoDia()
+        For Each venda In {"2, 0, '2019-02-05'", "1, 1, '2019-02-05'", "3, 0, '2019-03-05'"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Composição], [Data Caixa], [Preço], [Loja]) VALUES (993273, 'TESTE I32 BURRITO', " & venda & ", 100, 1)")
+        Next
+        FuncoesDados.Licenca_Grupo_Multiloja = "TALNELIX"
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_royalties_TalneLix)("73",
+            Sub(t)
+                CType(Tela.Membro(t, "cbMesA"), NumericUpDown).Value = 2
+                CType(Tela.Membro(t, "cbMesB"), NumericUpDown).Value = 2
+                CType(Tela.Membro(t, "cbAno"), NumericUpDown).Value = 2019
+                For Each campo In {"txtDolar=4", "TxtRoyalties=5", "TxtTxBase=1", "TxtCIDE=10", "TxtIOF=0", "TxtIR=15"}
+                    CType(Tela.Membro(t, campo.Split("="c)(0)), Control).Text = campo.Split("="c)(1)
+                Next
+                CType(Tela.Membro(t, "btFiltrar"), Button).PerformClick()
+                Application.DoEvents()
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CInt(vista.GetRowCellValue(i, "Loja")) = 1 AndAlso CInt(vista.GetRowCellValue(i, "Dia")) = 5)
+                Assert.Equal(200D, CDec(vista.GetRowCellValue(linha, "Gross sales (R$)")))
+                Assert.Equal(50D, CDec(vista.GetRowCellValue(linha, "Gross sales (US$)")))
+                Assert.Equal(2.5D, CDec(vista.GetRowCellValue(linha, "Royalties")))
+                Assert.Equal(0.25D, CDec(vista.GetRowCellValue(linha, "CIDE")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
