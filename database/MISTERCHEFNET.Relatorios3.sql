@@ -441,3 +441,80 @@ SET @Comando = @Comando + N' ORDER BY [Loja], YEAR([Data Caixa]), MONTH([Data Ca
 EXEC sp_executesql @Comando, N'@A int, @M1 int, @M2 int, @D decimal(18,4), @R decimal(18,4), @T decimal(18,4), @C decimal(18,4), @O decimal(18,4), @I decimal(18,4)',
     @Ano, @MesInicio, @MesFim, @Dolar, @Royalties, @TaxaBase, @CIDE, @IOF, @IR
 GO
+CREATE PROCEDURE [Proc_Rel_55_AnaliseProduto_P1_Inventario]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Produto float = NULL,
+@Loja int = NULL
+AS
+-- report 55, first part: the product's inventory counts in the store in the period, in stock units and in purchase
+-- units (divided by the stock's [Dividido por], as the screen's other parts convert), with their difference
+SELECT I.[Data], I.[Inventário], I.[Inventário] / E.[Dividido por] AS [Inventário Compra], I.[Diferença]
+FROM [Inventario] I INNER JOIN [Estoque] E ON I.[Código Produto] = E.[Código Produto] AND I.[Loja] = E.[Loja]
+WHERE I.[Código Produto] = @Produto AND I.[Loja] = @Loja AND I.[Data] >= @DataInicio AND I.[Data] <= @DataFim
+ORDER BY I.[Data], I.[Código Inventario]
+GO
+CREATE PROCEDURE [Proc_Rel_5_Balancete]
+@DataVencimento bit = 0,
+@ValorLiquido bit = 0,
+@Ano int = NULL,
+@Sangria bit = 0,
+@SemContraVale bit = 0,
+@SemCortesia bit = 0,
+@CalculaAssinadas bit = 0,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 5 (trial balance), the takings: the year's receipts by payment type and month and in all, dated by the
+-- till day or with @DataVencimento by the due date, net with @ValorLiquido, as the screen's own query reads
+-- [Recebimentos]; with @Sangria the cash drops alone (by [Valor Total]), else all but the drops, without contra
+-- vales or courtesies when asked, and without signed tabs unless @CalculaAssinadas (they come as credits);
+-- @SelecaoLojas: the screen's store condition (e.g. (Loja =1))
+DECLARE @Comando nvarchar(4000)
+DECLARE @Data nvarchar(50)
+DECLARE @Valor nvarchar(50)
+DECLARE @Mes int
+SET @Data = CASE WHEN @DataVencimento = 1 THEN N'[Data Vencimento]' ELSE N'[Data Caixa]' END
+SET @Valor = CASE WHEN @ValorLiquido = 1 AND @Sangria = 0 THEN N'[Valor Líquido]' ELSE N'[Valor Total]' END
+SET @Comando = N'SELECT [Tipo Pagamento]'
+SET @Mes = 1
+WHILE @Mes <= 12
+BEGIN
+    SET @Comando = @Comando + N', COALESCE(SUM(CASE WHEN MONTH(' + @Data + N') = ' + CAST(@Mes AS nvarchar(2)) + N' THEN ' + @Valor + N' END), 0) AS [' +
+        CASE @Mes WHEN 1 THEN N'Jan' WHEN 2 THEN N'Fev' WHEN 3 THEN N'Mar' WHEN 4 THEN N'Abr' WHEN 5 THEN N'Mai' WHEN 6 THEN N'Jun'
+        WHEN 7 THEN N'Jul' WHEN 8 THEN N'Ago' WHEN 9 THEN N'Set' WHEN 10 THEN N'Out' WHEN 11 THEN N'Nov' ELSE N'Dez' END + N']'
+    SET @Mes = @Mes + 1
+END
+SET @Comando = @Comando + N', COALESCE(SUM(' + @Valor + N'), 0) AS [Total] FROM [Recebimentos] WHERE YEAR(' + @Data + N') = @AnoFiltro AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
+IF @Sangria = 1 SET @Comando = @Comando + N' AND [Tipo Pagamento] = ''SANGRIA DINHEIRO'''
+ELSE
+BEGIN
+    SET @Comando = @Comando + N' AND [Tipo Pagamento] <> ''SANGRIA DINHEIRO'''
+    IF @SemContraVale = 1 SET @Comando = @Comando + N' AND [Tipo Pagamento] <> ''CONTRA VALE'''
+    IF @SemCortesia = 1 SET @Comando = @Comando + N' AND [Tipo Pagamento] <> ''CORTESIA'''
+    IF @CalculaAssinadas = 0 SET @Comando = @Comando + N' AND [Tipo Pagamento] <> ''ASSINADA'''
+END
+SET @Comando = @Comando + N' GROUP BY [Tipo Pagamento] ORDER BY [Tipo Pagamento]'
+EXEC sp_executesql @Comando, N'@AnoFiltro int', @Ano
+GO
+CREATE PROCEDURE [Proc_Rel_5_Balancete_P2_ContaCorrente]
+@Loja int = NULL,
+@Ano int = NULL,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 5 (trial balance), the credits: the signed tabs' entries of the year by month and in all, as the screen's
+-- own query reads [Conta Corrente Assinada] (not deleted); @SelecaoLojas: the screen's store condition on R
+DECLARE @Comando nvarchar(4000)
+DECLARE @Mes int
+SET @Comando = N'SELECT @LojaConfig AS [Loja]'
+SET @Mes = 1
+WHILE @Mes <= 12
+BEGIN
+    SET @Comando = @Comando + N', COALESCE(SUM(CASE WHEN MONTH(R.[Data Caixa]) = ' + CAST(@Mes AS nvarchar(2)) + N' THEN R.[Entrada] END), 0) AS [' +
+        CASE @Mes WHEN 1 THEN N'Jan' WHEN 2 THEN N'Fev' WHEN 3 THEN N'Mar' WHEN 4 THEN N'Abr' WHEN 5 THEN N'Mai' WHEN 6 THEN N'Jun'
+        WHEN 7 THEN N'Jul' WHEN 8 THEN N'Ago' WHEN 9 THEN N'Set' WHEN 10 THEN N'Out' WHEN 11 THEN N'Nov' ELSE N'Dez' END + N']'
+    SET @Mes = @Mes + 1
+END
+SET @Comando = @Comando + N', COALESCE(SUM(R.[Entrada]), 0) AS [Total] FROM [Conta Corrente Assinada] R WHERE ISNULL(R.[Deletado], 0) = 0 AND YEAR(R.[Data Caixa]) = @AnoFiltro AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
+SET @Comando = @Comando + N' HAVING COUNT(*) > 0'
+EXEC sp_executesql @Comando, N'@LojaConfig int, @AnoFiltro int', @Loja, @Ano
+GO
