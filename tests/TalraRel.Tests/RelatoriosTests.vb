@@ -47,6 +47,7 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Operador] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [pedido] WHERE [ID_PEDIDO] BETWEEN 993280 AND 993282")
+        Ambiente.Consulta("DELETE FROM [Inventario] WHERE [Nome Produto] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [pedido_item] WHERE [ID_PEDIDO] BETWEEN 993280 AND 993282")
     End Sub
 
@@ -915,6 +916,51 @@ Public Class RelatoriosTests
                 Assert.Equal(50D, CDec(vista.GetRowCellValue(linha, "Gross sales (US$)")))
                 Assert.Equal(2.5D, CDec(vista.GetRowCellValue(linha, "Royalties")))
                 Assert.Equal(0.25D, CDec(vista.GetRowCellValue(linha, "CIDE")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-132 report 55, Análise de Produto: the product typed by its code, its inventory counts of
+    ' the period in stock and purchase units
+    <Fact>
+    Public Sub Relatorio55InventariosDoProduto()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade], [Unidade Compra], [Dividido por], [Quantidade Estoque]) VALUES (993255, 1, 'TESTE I32 ARROZ', 'KG', 'FD', '5', 50)")
+        Ambiente.Consulta("INSERT INTO [Inventario] ([Inventário], [Código Produto], [Loja], [Data], [Diferença], [Código Inventario], [Nome Produto]) VALUES ('20', 993255, 1, '" & Dia & "', '-2', 993255, 'TESTE I32 ARROZ')")
+        Ambiente.Consulta("INSERT INTO [Inventario] ([Inventário], [Código Produto], [Loja], [Data], [Diferença], [Código Inventario], [Nome Produto]) VALUES ('30', 993255, 1, '2026-12-01', '0', 993256, 'TESTE I32 ARROZ')")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Analise_Produto_2)("55",
+            Sub(t)
+                Dim codigo = CType(Tela.Membro(t, "txtCodigo"), Control)
+                codigo.Text = "993255"
+                GetType(Control).GetMethod("OnKeyDown", Tela.Flags).Invoke(codigo, {New KeyEventArgs(Keys.Enter)})
+                Assert.Equal("TESTE I32 ARROZ", CType(Tela.Membro(t, "txtNomeProduto"), Control).Text)
+                Filtra(t, CDate("2026-11-01"), CDate("2026-11-30"))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Assert.Equal(1, vista.DataRowCount)
+                Assert.Equal(20D, CDec(vista.GetRowCellValue(0, "Inventário")))
+                Assert.Equal(4D, CDec(vista.GetRowCellValue(0, "Inventário Compra")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-128 report 5, Balancete: the year's takings by payment type in the columns of their
+    ' months, cash less its drops, courtesies left out when asked
+    <Fact>
+    Public Sub Relatorio5BalanceteDasReceitas()
+        For Each recebimento In {"'DINHEIRO', 100", "'SANGRIA DINHEIRO', 10", "'CORTESIA', 20", "'CARTAO', 40"}
+            Ambiente.Consulta("INSERT INTO [Recebimentos] ([Loja], [Data Caixa], [Nº Caixa], [Tipo Pagamento], [Valor Total]) VALUES (1, '2019-03-10', 9332, " & recebimento & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioBalancete)("5",
+            Sub(t)
+                CType(Tela.Membro(t, "txtDataInicio"), NumericUpDown).Value = 2019
+                CType(Tela.Membro(t, "chkSangria"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "ChkSemCortesia"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "btFiltrar"), Button).PerformClick()
+                Application.DoEvents()
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim receitas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Tipo")) = "RECEITAS").ToDictionary(Function(i) CStr(vista.GetRowCellValue(i, "Descrição")), Function(i) CDec(vista.GetRowCellValue(i, "Mar")))
+                Assert.Equal(90D, receitas("DINHEIRO"))
+                Assert.Equal(40D, receitas("CARTAO"))
+                Assert.False(receitas.ContainsKey("CORTESIA"))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
