@@ -518,3 +518,51 @@ SET @Comando = @Comando + N', COALESCE(SUM(R.[Entrada]), 0) AS [Total] FROM [Con
 SET @Comando = @Comando + N' HAVING COUNT(*) > 0'
 EXEC sp_executesql @Comando, N'@LojaConfig int, @AnoFiltro int', @Loja, @Ano
 GO
+CREATE PROCEDURE [Proc_Rel_3_Faturamento]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@ColunaTotal varchar(100) = 'Total',
+@Loja bit = 0,
+@Caixa bit = 0,
+@Periodo bit = 0,
+@Operador bit = 0,
+@Cortesias bit = 0,
+@Assinada bit = 0,
+@Sangria bit = 0,
+@ListaTipoPagamentos varchar(8000) = NULL,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 3: the takings of the till days of the period by day (and store, till, shift, operator when checked), one
+-- column per payment type (@ListaTipoPagamentos: the screen's subqueries, one per type) and the total under the
+-- screen's name for it, as the screen's own query reads [Recebimentos]: courtesies and signed tabs left out when
+-- checked, cash drops never counted and with @Sangria taken off; @SelecaoLojas: the screen's store condition
+DECLARE @Comando nvarchar(max)
+DECLARE @Colunas nvarchar(1000)
+DECLARE @Chaves nvarchar(1000)
+DECLARE @Lojas nvarchar(4000)
+SET @Lojas = ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
+SET @Colunas = N''
+SET @Chaves = N''
+IF @Loja = 1 SELECT @Colunas = @Colunas + N' C.[Loja] AS [Loja],', @Chaves = @Chaves + N', C.[Loja]'
+IF @Caixa = 1 SELECT @Colunas = @Colunas + N' C.[Nº Caixa] AS [Caixa],', @Chaves = @Chaves + N', C.[Nº Caixa]'
+IF @Periodo = 1 SELECT @Colunas = @Colunas + N' C.[Período] AS [Período],', @Chaves = @Chaves + N', C.[Período]'
+IF @Operador = 1 SELECT @Colunas = @Colunas + N' C.[Operador] AS [Operador],', @Chaves = @Chaves + N', C.[Operador]'
+DECLARE @Mesmo nvarchar(1000)
+SET @Mesmo = N''
+IF @Caixa = 1 SET @Mesmo = @Mesmo + N' AND [Nº Caixa] = C.[Nº Caixa]'
+IF @Periodo = 1 SET @Mesmo = @Mesmo + N' AND [Período] = C.[Período]'
+IF @Operador = 1 SET @Mesmo = @Mesmo + N' AND [Operador] = C.[Operador]'
+SET @Mesmo = @Mesmo + CASE WHEN @Loja = 1 THEN N' AND Loja = C.Loja' ELSE N' AND ' + @Lojas END
+SET @Comando = N'SELECT C.[Data Caixa] AS [Data Caixa],' + @Colunas + N' ' + ISNULL(@ListaTipoPagamentos, N'')
+SET @Comando = @Comando + N'(SELECT SUM([Valor Total]) FROM [Recebimentos] WHERE [Data Caixa] = C.[Data Caixa]' + @Mesmo
+IF @Cortesias = 1 SET @Comando = @Comando + N' AND [Tipo Pagamento] <> ''CORTESIA'''
+IF @Assinada = 1 SET @Comando = @Comando + N' AND [Tipo Pagamento] <> ''ASSINADA'''
+SET @Comando = @Comando + N' AND [Tipo Pagamento] <> ''SANGRIA DINHEIRO'')'
+IF @Sangria = 1 SET @Comando = @Comando + N' - ISNULL((SELECT SUM([Valor Total]) FROM [Recebimentos] WHERE [Data Caixa] = C.[Data Caixa]' + @Mesmo + N' AND [Tipo Pagamento] = ''SANGRIA DINHEIRO''), 0)'
+SET @Comando = @Comando + N' AS [' + REPLACE(@ColunaTotal, N']', N']]') + N'] FROM [Recebimentos] C WHERE'
+IF @Cortesias = 1 SET @Comando = @Comando + N' [Tipo Pagamento] <> ''CORTESIA'' AND'
+IF @Assinada = 1 SET @Comando = @Comando + N' [Tipo Pagamento] <> ''ASSINADA'' AND'
+SET @Comando = @Comando + N' C.[Data Caixa] >= @Inicio AND C.[Data Caixa] <= @Fim AND ' + @Lojas
+SET @Comando = @Comando + N' GROUP BY C.[Data Caixa]' + @Chaves + N' ORDER BY C.[Data Caixa]' + @Chaves
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO
