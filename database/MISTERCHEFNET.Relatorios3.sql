@@ -566,3 +566,29 @@ SET @Comando = @Comando + N' C.[Data Caixa] >= @Inicio AND C.[Data Caixa] <= @Fi
 SET @Comando = @Comando + N' GROUP BY C.[Data Caixa]' + @Chaves + N' ORDER BY C.[Data Caixa]' + @Chaves
 EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
 GO
+CREATE PROCEDURE [Proc_Rel_37_ComparativoContas]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Plano1 bit = 1,
+@Data varchar(50) = 'Data Vencimento',
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 37: the payables of the period (by the date chosen) by account of plan 1 or 2, their share of all the
+-- period's payables and the share the account is expected to take, as the screen's query in 055 reads them:
+-- purchase payables spread over their order's accounts by its [%]; @SelecaoLojas: the screen's store condition on C
+DECLARE @Comando nvarchar(max)
+DECLARE @Coluna nvarchar(60)
+DECLARE @Plano nvarchar(60)
+DECLARE @Lojas nvarchar(4000)
+SET @Coluna = CASE WHEN @Data IN ('Data Vencimento', 'Data Emissão', 'Data Pagamento', 'Data Registro') THEN N'[' + @Data + N']' ELSE N'[Data Vencimento]' END
+SET @Plano = CASE WHEN @Plano1 = 1 THEN N'[Plano de Contas]' ELSE N'[Plano de Contas2]' END
+SET @Lojas = ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
+SET @Comando = N'SELECT Tmp.[Plano] AS [Plano], ROUND(COALESCE(SUM(Tmp.[Valor]), 0), 2) AS [Valor],'
+SET @Comando = @Comando + N' (100 * SUM(Tmp.[Valor]) / (SELECT SUM([Valor]) FROM [Contas a Pagar] WHERE ISNULL([Deletado], 0) = 0 AND ' + @Coluna + N' >= @Inicio AND ' + @Coluna + N' <= @Fim AND ' + REPLACE(@Lojas, N'C.', N'') + N')) AS [Realizado],'
+SET @Comando = @Comando + N' ISNULL((SELECT MAX([Percentual Esperado]) FROM [Plano de Contas] WHERE [Nome Conta] = Tmp.[Plano] AND [Número Plano] = ' + CASE WHEN @Plano1 = 1 THEN N'1' ELSE N'2' END + N'), 0) AS [Esperado]'
+SET @Comando = @Comando + N' FROM (SELECT C.' + @Plano + N' AS [Plano], SUM(C.[Valor]) AS [Valor] FROM [Contas a Pagar] C WHERE ISNULL(C.[Deletado], 0) = 0 AND C.' + @Coluna + N' >= @Inicio AND C.' + @Coluna + N' <= @Fim AND ' + @Lojas + N' AND ISNULL(C.[Compra], 0) = 0 GROUP BY C.' + @Plano
+SET @Comando = @Comando + N' UNION ALL SELECT TP.[Plano], SUM(TP.[Valor]) FROM (SELECT SUM(C.[Valor]) / 100 * P.[%] AS [Valor], P.[Nº Pedido], P.' + @Plano + N' AS [Plano] FROM [Contas a Pagar] C INNER JOIN [Pedidos Compras Entregues] P ON C.[Nº Pedido] = P.[Nº Pedido]'
+SET @Comando = @Comando + N' WHERE C.[Valor] > 0 AND C.' + @Coluna + N' >= @Inicio AND C.' + @Coluna + N' <= @Fim AND ' + @Lojas + N' AND ISNULL(C.[Deletado], 0) = 0 AND C.[Compra] = 1 GROUP BY P.[Nº Pedido], P.' + @Plano + N', P.[%]) AS TP GROUP BY TP.[Plano]) AS Tmp'
+SET @Comando = @Comando + N' GROUP BY Tmp.[Plano] ORDER BY Tmp.[Plano]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO

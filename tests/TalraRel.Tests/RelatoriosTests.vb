@@ -48,6 +48,7 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Operador] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [pedido] WHERE [ID_PEDIDO] BETWEEN 993280 AND 993282")
         Ambiente.Consulta("DELETE FROM [Inventario] WHERE [Nome Produto] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Plano de Contas] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [pedido_item] WHERE [ID_PEDIDO] BETWEEN 993280 AND 993282")
     End Sub
 
@@ -983,6 +984,28 @@ Public Class RelatoriosTests
                 Assert.Equal(90D, CDec(vista.GetRowCellValue(linha, "DINHEIRO")))
                 Assert.Equal(40D, CDec(vista.GetRowCellValue(linha, "CARTAO")))
                 Assert.Equal(130D, CDec(vista.GetRowCellValue(linha, "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-134 report 37, Comparativo de Contas: the period's payables by account of plan 1, each
+    ' account's share of them and the share it is expected to take
+    <Fact>
+    Public Sub Relatorio37ComparativoDeContas()
+        Ambiente.Consulta("INSERT INTO [Plano de Contas] ([Número Plano], [Nome Conta], [Percentual Esperado], [Operador]) VALUES (1, 'TESTE I32 ALUGUEL', 50, 'ADMINISTRADOR')")
+        For Each conta In {"'TESTE I32 ALUGUEL', 300", "'TESTE I32 LUZ', 100"}
+            Ambiente.Consulta("INSERT INTO [Contas a Pagar] ([Loja], [Deletado], [Compra], [Data Vencimento], [Plano de Contas], [Valor]) VALUES (1, 0, 0, '2019-04-10', " & conta & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioContasaPagarComparativo)("37",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkPlano1"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "CbDataEscolhida"), ComboBox).SelectedItem = "Data Vencimento"
+                Filtra(t, New Date(2019, 4, 1), New Date(2019, 4, 30))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Plano")) = "TESTE I32 ALUGUEL")
+                Assert.Equal(300D, CDec(vista.GetRowCellValue(linha, "Valor")))
+                Assert.Equal(75D, Math.Round(CDec(vista.GetRowCellValue(linha, "Realizado")), 2))
+                Assert.Equal(50D, CDec(vista.GetRowCellValue(linha, "Esperado")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
