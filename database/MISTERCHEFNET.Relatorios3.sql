@@ -592,3 +592,31 @@ SET @Comando = @Comando + N' WHERE C.[Valor] > 0 AND C.' + @Coluna + N' >= @Inic
 SET @Comando = @Comando + N' GROUP BY Tmp.[Plano] ORDER BY Tmp.[Plano]'
 EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
 GO
+CREATE PROCEDURE [Proc_Rel_14_AcompanhamentoGeralCasa]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@SemCortesias bit = 0,
+@Loja bit = 0,
+@ColunaTotal varchar(100) = 'Total',
+@ColunasGrupos varchar(max) = NULL,
+@SelecaoLojas varchar(4000) = NULL
+AS
+-- report 14: each till day's sales (products, not their parts) by group, one column per group (@ColunasGrupos:
+-- the screen's subqueries, one per group) and in all under the screen's name for it, by store when checked, as
+-- the screen's own query reads [Produto]; @SemCortesias leaves courtesies out; @SelecaoLojas: the screen's store
+-- condition on C (e.g. (C.Loja =1))
+DECLARE @Comando nvarchar(max)
+DECLARE @Lojas nvarchar(4000)
+SET @Lojas = ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
+SET @Comando = N'SELECT C.[Data Caixa] AS [Data Caixa], '
+IF @Loja = 1 SET @Comando = @Comando + N'RTRIM(CAST(C.[Loja] AS nchar)) + ''-'' + L.[Nome Loja] AS [Loja], '
+SET @Comando = @Comando + ISNULL(@ColunasGrupos, N'') + N'(SELECT SUM([Quantidade] * [Preço]) FROM [Produto] WHERE [Composição] = 0'
+IF @SemCortesias = 1 SET @Comando = @Comando + N' AND ISNULL([Cortesia], 0) = 0'
+SET @Comando = @Comando + N' AND [Data Caixa] = C.[Data Caixa] AND ' + CASE WHEN @Loja = 1 THEN N'Loja = C.Loja' ELSE REPLACE(@Lojas, N'C.', N'') END + N') AS [' + REPLACE(@ColunaTotal, N']', N']]') + N']'
+SET @Comando = @Comando + N' FROM [Lojas] L INNER JOIN [Produto] C ON C.[Loja] = L.[Código Loja] WHERE C.[Composição] = 0 AND '
+IF @SemCortesias = 1 SET @Comando = @Comando + N'ISNULL(C.[Cortesia], 0) = 0 AND '
+SET @Comando = @Comando + N'C.[Data Caixa] >= @Inicio AND C.[Data Caixa] <= @Fim AND ' + @Lojas + N' GROUP BY C.[Data Caixa]'
+IF @Loja = 1 SET @Comando = @Comando + N', C.[Loja], L.[Nome Loja] ORDER BY C.[Loja], C.[Data Caixa]'
+ELSE SET @Comando = @Comando + N' ORDER BY C.[Data Caixa]'
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
+GO

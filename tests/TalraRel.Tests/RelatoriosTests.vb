@@ -1010,4 +1010,23 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' J-054-132 report 14, Acompanhamento Geral da Casa: each day's sales by group, one column a
+    ' group, and the day's total (not the parts of products)
+    <Fact>
+    Public Sub Relatorio14AcompanhamentoPorGrupo()
+        For Each venda In {"'TESTE I32 LANCHES', 2, 10, 0", "'TESTE I32 SUCOS', 1, 5, 0", "'TESTE I32 LANCHES', 4, 1, 1"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Grupo], [Quantidade], [Preço], [Composição], [Loja], [Data Caixa]) VALUES (993214, 'TESTE I32 LANCHE', " & venda & ", 1, '2019-06-10')")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutoAcompanhamento)("14",
+            Sub(t)
+                Filtra(t, New Date(2019, 6, 10), New Date(2019, 6, 10))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Assert.Equal(1, vista.DataRowCount)
+                Assert.Equal(20D, CDec(vista.GetRowCellValue(0, "TESTE I32 LANCHES")))
+                Assert.Equal(5D, CDec(vista.GetRowCellValue(0, "TESTE I32 SUCOS")))
+                Assert.Equal(25D, CDec(vista.GetRowCellValue(0, "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
 End Class
