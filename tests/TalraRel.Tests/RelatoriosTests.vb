@@ -1029,4 +1029,23 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Meus Relatórios without the report builder's licence: refused with its message, nothing started
+    <Fact>
+    Public Sub MeusRelatoriosSemLicencaRecusa()
+        Licenca_Gerador_Relatorio = False
+        Dim mensagens As New List(Of String)
+        Using caixas As New Timer With {.Interval = 150}
+            AddHandler caixas.Tick, Sub()
+                                        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                            mensagens.Add(CStr(Tela.Membro(f, "msgbox_text")))
+                                            f.Close()
+                                        Next
+                                    End Sub
+            caixas.Start()
+            GetType(FRM_Abertura_Principal).GetMethod("btnMenuMeusRelatoriosGerador_ItemClick", Tela.Flags).Invoke(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FRM_Abertura_Principal)), {Nothing, Nothing})
+        End Using
+        Assert.Equal({"Você não possui permissão para visualizar esses relatórios!"}, mensagens)
+        Assert.DoesNotContain(Process.GetProcesses(), Function(p) LinhaDeComando(p.Id).Contains("GeradorDeRelatorios.exe"))
+    End Sub
+
 End Class
