@@ -20,6 +20,8 @@ Public Class RelatoriosTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Licenca_Multilojas = False
+        Config.Config_Geral_Sodexho = False
+        FuncoesDados.Licenca_Grupo_Multiloja = ""
         Licenca_Office = False
         Limpa()
     End Sub
@@ -38,6 +40,16 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Pedidos Cancelados] WHERE [Nome Produto] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Comissões] WHERE [Código Vendedor] = 9932")
         Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9932")
+        Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Recebimentos] WHERE [Nº Caixa] = 9332")
+        Ambiente.Consulta("DELETE FROM [Transferencia Mesa] WHERE [Nome Produto] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Diferenças de Caixa] WHERE [Nº Caixa] = 9332")
+        Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Nº Caixa] = 9332")
+        Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Operador] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [pedido] WHERE [ID_PEDIDO] BETWEEN 993280 AND 993282")
+        Ambiente.Consulta("DELETE FROM [Inventario] WHERE [Nome Produto] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Plano de Contas] LIKE 'TESTE I32%'")
+        Ambiente.Consulta("DELETE FROM [pedido_item] WHERE [ID_PEDIDO] BETWEEN 993280 AND 993282")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -366,6 +378,674 @@ Public Class RelatoriosTests
             End Sub)
         Assert.Empty(mensagens)
         Assert.Equal({"TESTEI32A,TESTEI32B", "TESTEI32B"}, series)
+    End Sub
+
+    ' J-054-146 Relatórios ▸ Gráficos, 0006 - Vendas por Grupos: the year's sales of the store by
+    ' group (not the parts of products) drawn as the pie's slices
+    <Fact>
+    Public Sub GraficoVendasPorGrupo()
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Valor Total], [Sangria], [Repique]) VALUES (1, '2019-05-10', 93, 93246, 60, 0, 0)")
+        For Each venda In {"'TESTE I32 MASSAS', 2, 10, 0", "'TESTE I32 MASSAS', 1, 5, 1", "'TESTE I32 VINHOS', 1, 40, 0"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Grupo], [Quantidade], [Preço], [Composição], [Loja], [Data Caixa]) VALUES (993246, 'TESTE I32 PRATO', " & venda & ", 1, '2019-05-10')")
+        Next
+        Dim fatias As New Dictionary(Of String, Double)
+        Dim mensagens = Tela.Abre(Of Frm_Grafico_Geral)(
+            Sub() GetType(FRM_Abertura_Principal).GetMethod("btnMenuGraficos_Geral_ItemClick", Tela.Flags).Invoke(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FRM_Abertura_Principal)), {Nothing, Nothing}),
+            Sub(t)
+                CType(Tela.Membro(t, "cboGrafico"), DevExpress.XtraEditors.ComboBoxEdit).SelectedItem = "0006 - Vendas por Grupos"
+                CType(Tela.Membro(t, "cboAno"), DevExpress.XtraEditors.LookUpEdit).EditValue = 2019
+                CType(Tela.Membro(t, "btnFiltrar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Dim pizza = CType(Tela.Membro(t, "Grafico1"), Xceed.Chart.ChartControl).Charts(0).Series(0)
+                For i = 0 To pizza.Values.Count - 1
+                    fatias(CStr(pizza.XValues(i))) = pizza.Values.GetValueForIndex(i)
+                Next
+            End Sub)
+        Assert.Empty(mensagens)
+        Assert.Equal(20.0, fatias("TESTE I32 MASSAS"))
+        Assert.Equal(40.0, fatias("TESTE I32 VINHOS"))
+    End Sub
+
+    ''' <summary>An SMTP server on this machine that keeps what it is sent.</summary>
+    Private Shared Function ServidorSmtp(ByVal ouvinte As Net.Sockets.TcpListener, ByVal recebido As IO.StringWriter) As Threading.Thread
+        Dim t As New Threading.Thread(Sub()
+                                          Using c = ouvinte.AcceptTcpClient(), s = c.GetStream(), r As New IO.StreamReader(s), w As New IO.StreamWriter(s) With {.AutoFlush = True, .NewLine = vbCrLf}
+                                              w.WriteLine("220 localhost")
+                                              Dim dados = False
+                                              Do
+                                                  Dim linha = r.ReadLine()
+                                                  If linha Is Nothing Then Exit Do
+                                                  If dados Then
+                                                      If linha = "." Then dados = False : w.WriteLine("250 ok") Else recebido.WriteLine(linha)
+                                                  ElseIf linha.StartsWith("DATA") Then
+                                                      dados = True : w.WriteLine("354 go")
+                                                  ElseIf linha.StartsWith("QUIT") Then
+                                                      w.WriteLine("221 bye") : Exit Do
+                                                  Else
+                                                      recebido.WriteLine(linha)
+                                                      w.WriteLine("250 ok")
+                                                  End If
+                                              Loop
+                                          End Using
+                                      End Sub) With {.IsBackground = True}
+        t.Start()
+        Return t
+    End Function
+
+    ' J-054-147 Relatórios ▸ Mala Direta: the customers selected by code are marked, and Enviar
+    ' E-mail sends each the text written, with his first name in it, through the store's SMTP server
+    <Fact>
+    Public Sub MalaDiretaEnviaEmail()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [e-mail], [Deletado], [Mala Direta]) VALUES (993247, 'TESTE I32 JOANA SILVA', 1, 'joana@exemplo.com.br', 0, 0)")
+        Dim ouvinte As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        ouvinte.Start()
+        Dim recebido As New IO.StringWriter
+        Dim servidor = ServidorSmtp(ouvinte, recebido)
+        Dim ini = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/dravedex/dravedex.ini")
+        Dim original = IO.File.ReadAllText(ini)
+        IO.File.AppendAllText(ini, vbCrLf & "[Email]" & vbCrLf & "ServerPort=" & CType(ouvinte.LocalEndpoint, Net.IPEndPoint).Port & vbCrLf & "SMTPUseSSL=0" & vbCrLf)
+        Config.Config_Compras_Servidor_SMTP = "127.0.0.1"
+        Config.Config_Compras_Email = "Loja"
+        Config.Config_Compras_Usuario_SMTP = "loja@exemplo.com.br"
+        Config.Config_Compras_Senha_SMTP = "x"
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_Mala_Direta_Seleciona)(
+                Sub() GetType(FRM_Abertura_Principal).GetMethod("btnMenuRelatoriosMalaDireta_ItemClick", Tela.Flags).Invoke(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FRM_Abertura_Principal)), {Nothing, Nothing}),
+                Sub(t)
+                    CType(Tela.Membro(t, "txtCodigoClienteInicial"), Control).Text = "993247"
+                    Tela.Clica(t, "btnMenuSelecionar")
+                    Assert.Equal({"TESTE I32 JOANA SILVA"}, Coluna(t, "GridView2", "Nome Cliente"))
+                    ' the e-mail's text, in its own window
+                    Using relogio As New Timer With {.Interval = 200}
+                        AddHandler relogio.Tick, Sub()
+                                                     Dim email = Application.OpenForms.OfType(Of FRM_Mala_Direta_Email)().FirstOrDefault(Function(f) f.Visible)
+                                                     If email Is Nothing Then Return
+                                                     relogio.Stop()
+                                                     CType(Tela.Membro(email, "txtAssunto"), Control).Text = "Novidades"
+                                                     CType(Tela.Membro(email, "txtTexto"), Control).Text = "Olá [Nome Cliente], venha provar o novo cardápio."
+                                                     CType(Tela.Membro(email, "rdbPrimeiroNome"), RadioButton).Checked = True
+                                                     Tela.Clica(email, "btnMenuEnviar")
+                                                 End Sub
+                        relogio.Start()
+                        Tela.Clica(t, "btnMenuEnviarEmail")
+                    End Using
+                End Sub)
+            servidor.Join(5000)
+            Assert.Equal({"E-mails enviados com sucesso!"}, mensagens)
+            Assert.Contains("<joana@exemplo.com.br>", recebido.ToString)
+            Assert.Contains("Novidades", recebido.ToString)
+        Finally
+            ouvinte.Stop()
+            IO.File.WriteAllText(ini, original)
+            FuncoesDados.EmailAssunto = ""
+        End Try
+    End Sub
+
+    ''' <summary>A product of the stock and its deliveries (day, quantity, bonus, value) by a supplier of the tests.</summary>
+    Private Shared Sub Entregas(ByVal ParamArray entregas As String())
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade Compra], [Preço]) VALUES (993216, 1, 'TESTE I32 FARINHA', 'KG', 4)")
+        For Each entrega In entregas
+            Ambiente.Consulta("INSERT INTO [Pedidos Compras Entregues] ([CÓDIGO PRODUTO], [Loja], [Grupo], [Fornecedor], [Deletado], [Data Entrega], [Quantidade Entregue], [Bonificado], [Valor]) VALUES (993216, 1, 'INSUMOS', 'TESTE I32 MOINHO', 0, " & entrega & ")")
+        Next
+    End Sub
+
+    ' J-054-133 report 16, Compras de Produtos Diárias: each delivery of the period with its day,
+    ' quantity and value; not those of other days, nor bonus deliveries when only the others are asked
+    <Fact>
+    Public Sub Relatorio16ComprasDiarias()
+        Entregas("'" & Dia & "', 10, 0, 40", "'" & Dia & "', 3, 1, 12", "'2026-11-04', 7, 0, 28")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasProdutosDiarias)("16",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkBonificados"), DevExpress.XtraEditors.CheckEdit).Checked = False
+                CType(Tela.Membro(t, "ChkNaoBonificados"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 FARINHA").ToList()
+                Assert.Single(linhas)
+                Assert.Equal(10D, CDec(vista.GetRowCellValue(linhas(0), "Quantidade")))
+                Assert.Equal(40D, CDec(vista.GetRowCellValue(linhas(0), "Valor")))
+                Assert.Equal("TESTE I32 MOINHO", CStr(vista.GetRowCellValue(linhas(0), "Fornecedor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-133 report 17, Preço Médio de Compras: the product delivered in the period, by supplier
+    <Fact>
+    Public Sub Relatorio17PrecoMedio()
+        Entregas("'" & Dia & "', 10, 0, 40", "'2026-11-04', 7, 0, 28")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasPrecoMedio)("17",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkFornecedor"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 FARINHA").ToList()
+                Assert.Single(linhas)
+                Assert.Equal("TESTE I32 MOINHO", CStr(vista.GetRowCellValue(linhas(0), "Fornecedor")))
+                Assert.Equal(4D, CDec(vista.GetRowCellValue(linhas(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-145 Relatórios ▸ Calendário de Aniversários: a day chosen in the month shown lists the
+    ' store's customers born on that day of any year, with their age, marked for the mailing
+    <Fact>
+    Public Sub CalendarioDeAniversarios()
+        Dim nascimento = New Date(1990, Date.Today.Month, 20)
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [Data Nascimento], [Mala Direta]) VALUES (993245, 'TESTE I32 ANIVERSARIANTE', 1, '" & nascimento.ToString("yyyy-MM-dd") & "', 0)")
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [Data Nascimento], [Mala Direta]) VALUES (993246, 'TESTE I32 OUTRO DIA', 1, '" & nascimento.AddDays(1).ToString("yyyy-MM-dd") & "', 0)")
+        Dim nomes As New List(Of String)
+        Dim idade As String = "", mala As Object = Nothing
+        Dim mensagens = Tela.Abre(Of FRM_Calendario_Aniversarios)(
+            Sub() GetType(FRM_Abertura_Principal).GetMethod("btnMenuRelatoriosCalendarioAniversarios_ItemClick", Tela.Flags).Invoke(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FRM_Abertura_Principal)), {Nothing, Nothing}),
+            Sub(t)
+                ' the user clicks day 20 of the month the calendar shows
+                Dim dias = Tela.Membro(Tela.Membro(t, "ControleCalendario1"), "lblDia")
+                Dim rotulos = CType(dias.GetType().BaseType.GetField("items", Tela.Flags).GetValue(dias), IEnumerable(Of KeyValuePair(Of Short, Label)))
+                GetType(Control).GetMethod("OnClick", Tela.Flags).Invoke(rotulos.Single(Function(r) r.Value.Text = "20").Value, {EventArgs.Empty})
+                ' the screen's timer loads the chosen day
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim limite = Date.Now.AddSeconds(5)
+                Do While vista.DataRowCount = 0 AndAlso Date.Now < limite
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                Loop
+                nomes.AddRange(Coluna(t, "GridView2", "Nome Cliente").Where(Function(n) n.StartsWith("TESTE I32")))
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).First(Function(i) CStr(vista.GetRowCellValue(i, "Nome Cliente")) = "TESTE I32 ANIVERSARIANTE")
+                idade = vista.GetRowCellDisplayText(linha, "Idade")
+                mala = vista.GetRowCellValue(linha, "Mala Direta")
+            End Sub)
+        Assert.Empty(mensagens)
+        Assert.Equal({"TESTE I32 ANIVERSARIANTE"}, nomes)
+        Assert.Equal(CStr(Date.Today.Year - 1990), idade)
+        Assert.True(CBool(mala))
+    End Sub
+
+    ' J-054-148 Relatórios ▸ Meus Relatórios (with the report builder's licence): starts 045's
+    ' GeradorDeRelatorios.exe from C:\Ms\DraveDex\Uteis with the operator on its command line
+    <Fact>
+    Public Sub MeusRelatoriosIniciaOGerador()
+        Dim uteis = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/dravedex/Uteis")
+        Dim gerador = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(RelatoriosTests).Assembly.CodeBase).LocalPath), "../../../../045_GeradorDeRelatorios/src/bin/Debug"))
+        ' the exe with its libraries, as ./start places it
+        IO.Directory.CreateDirectory(uteis)
+        For Each arquivo In IO.Directory.GetFiles(gerador)
+            Dim destino = IO.Path.Combine(uteis, IO.Path.GetFileName(arquivo))
+            If Not IO.File.Exists(destino) Then symlink(arquivo, destino)
+        Next
+        Licenca_Gerador_Relatorio = True
+        ' its libraries are found as ./start finds them (MONO_PATH: Mono probes no folder named with C:)
+        Environment.SetEnvironmentVariable("MONO_PATH", gerador)
+        Dim mensagens As New List(Of String)
+        Dim iniciado As Process = Nothing
+        Using caixas As New Timer With {.Interval = 150}
+            AddHandler caixas.Tick, Sub()
+                                        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                            mensagens.Add(CStr(Tela.Membro(f, "msgbox_text")))
+                                            f.Close()
+                                        Next
+                                    End Sub
+            caixas.Start()
+            GetType(FRM_Abertura_Principal).GetMethod("btnMenuMeusRelatoriosGerador_ItemClick", Tela.Flags).Invoke(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FRM_Abertura_Principal)), {Nothing, Nothing})
+        End Using
+        Try
+            Dim limite = Date.Now.AddSeconds(10)
+            Do While iniciado Is Nothing AndAlso Date.Now < limite
+                iniciado = Process.GetProcesses().FirstOrDefault(Function(p) LinhaDeComando(p.Id).Contains("GeradorDeRelatorios.exe"))
+                Threading.Thread.Sleep(100)
+            Loop
+            Assert.Empty(mensagens)
+            Assert.NotNull(iniciado)
+            Dim linha = LinhaDeComando(iniciado.Id)
+            Assert.Contains("C:\Ms\DraveDex\Uteis\GeradorDeRelatorios.exe", linha)
+            Assert.Contains(" 1 ADMINISTRADOR ", linha.Replace(ChrW(0), " "))
+        Finally
+            Licenca_Gerador_Relatorio = False
+            Environment.SetEnvironmentVariable("MONO_PATH", Nothing)
+            ' the builder, started alone, stops at its own checks; it is ended here if it has not
+            Try
+                If iniciado IsNot Nothing Then iniciado.Kill()
+            Catch ex As InvalidOperationException
+            End Try
+        End Try
+    End Sub
+
+    Private Shared Function LinhaDeComando(ByVal processo As Integer) As String
+        Try
+            Return IO.File.ReadAllText("/proc/" & processo & "/cmdline")
+        Catch ex As Exception
+            Return ""
+        End Try
+    End Function
+
+    Private Declare Function symlink Lib "libc" (ByVal alvo As String, ByVal link As String) As Integer
+
+    ' J-054-133 report 15, Compras de Produtos: by supplier, the quantity and value each product was
+    ' delivered in the period, bonus deliveries left out when only the others are asked
+    <Fact>
+    Public Sub Relatorio15ComprasDeProdutos()
+        Entregas("'" & Dia & "', 10, 0, 40", "'" & Dia & "', 5, 0, 20", "'" & Dia & "', 3, 1, 12", "'2026-11-04', 7, 0, 28")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasProdutos)("15",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkFornecedor"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "ChkBonificados"), DevExpress.XtraEditors.CheckEdit).Checked = False
+                CType(Tela.Membro(t, "ChkNaoBonificados"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 FARINHA").ToList()
+                Assert.Single(linhas)
+                Assert.Equal("TESTE I32 MOINHO", CStr(vista.GetRowCellValue(linhas(0), "Fornecedor")))
+                Assert.Equal(15D, CDec(vista.GetRowCellValue(linhas(0), "Quantidade")))
+                Assert.Equal(60D, CDec(vista.GetRowCellValue(linhas(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ''' <summary>Sets the year of a monthly report and presses Filtrar.</summary>
+    Private Shared Sub FiltraAno(ByVal t As Form, ByVal ano As Integer)
+        CType(Tela.Membro(t, "txtDataInicio"), NumericUpDown).Value = ano
+        CType(Tela.Membro(t, "btFiltrar"), Button).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ' J-054-133 report 18, Compras Mensais de Fornecedores: the supplier's deliveries of the year
+    ' in the columns of their months, with the year's total
+    <Fact>
+    Public Sub Relatorio18ComprasMensaisDoFornecedor()
+        Entregas("'2026-03-10', 10, 0, 40", "'2026-03-20', 5, 1, 20", "'2026-11-04', 7, 0, 28", "'2025-03-10', 1, 0, 99")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasFornecedoresMensal)("18",
+            Sub(t)
+                FiltraAno(t, 2026)
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Fornecedor")) = "TESTE I32 MOINHO")
+                Assert.Equal(60D, CDec(vista.GetRowCellValue(linha, "Mar")))
+                Assert.Equal(28D, CDec(vista.GetRowCellValue(linha, "Nov")))
+                Assert.Equal(0D, CDec(vista.GetRowCellValue(linha, "Jan")))
+                Assert.Equal(88D, CDec(vista.GetRowCellValue(linha, "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-133 report 19, Compras Mensais de Produtos: the product's deliveries of the year by month
+    <Fact>
+    Public Sub Relatorio19ComprasMensaisDoProduto()
+        Entregas("'2026-03-10', 10, 0, 40", "'2026-11-04', 7, 0, 28", "'2025-03-10', 1, 0, 99")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasProdutosMensal)("19",
+            Sub(t)
+                FiltraAno(t, 2026)
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 FARINHA")
+                Assert.Equal(40D, CDec(vista.GetRowCellValue(linha, "Mar")))
+                Assert.Equal(28D, CDec(vista.GetRowCellValue(linha, "Nov")))
+                Assert.Equal(68D, CDec(vista.GetRowCellValue(linha, "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-126 report 49, Faturamento por Período: by day and till, the takings of each shift and in
+    ' all; courtesies left out, and with Sangria the shift's cash drops taken off
+    <Fact>
+    Public Sub Relatorio49FaturamentoPorTurno()
+        For Each recebimento In {"'1', 'DINHEIRO', 50", "'3', 'CARTAO', 30", "'3', 'SANGRIA DINHEIRO', 10", "'2', 'CORTESIA', 20"}
+            Ambiente.Consulta("INSERT INTO [Recebimentos] ([Loja], [Data Caixa], [Nº Caixa], [Período], [Tipo Pagamento], [Valor Total]) VALUES (1, '" & Dia & "', 9332, " & recebimento & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Faturamento_Periodo)("49",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkCaixa"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "chkSangria"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CInt(vista.GetRowCellValue(i, "Nº Caixa")) = 9332)
+                Assert.Equal(50D, CDec(vista.GetRowCellValue(linha, "1")))
+                Assert.Equal(DBNull.Value, vista.GetRowCellValue(linha, "2"))
+                Assert.Equal(20D, CDec(vista.GetRowCellValue(linha, "3")))
+                Assert.Equal(70D, CDec(vista.GetRowCellValue(linha, "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-124 report 75, Descida de Produtos: the quantity of each product sold in the period (not
+    ' the composed ones), its cost by the purchase unit, and the quantity grown by each percentage
+    <Fact>
+    Public Sub Relatorio75DescidaDeProdutos()
+        For Each venda In {"4, 0", "6, 0", "5, 1"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Unidade], [Quantidade], [Preço Compra], [Dividido por], [Composto], [Loja], [Data Caixa]) VALUES (993275, 'TESTE I32 CARNE', 'KG', " & venda.Split(","c)(0) & ", 30, '2', " & venda.Split(","c)(1) & ", 1, '" & Dia & "')")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioDescidaProdutos)("75",
+            Sub(t)
+                CType(Tela.Membro(t, "txtPercentual1"), Control).Text = "10"
+                CType(Tela.Membro(t, "txtPercentual2"), Control).Text = "50"
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 CARNE")
+                Assert.Equal(10D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
+                Assert.Equal(150D, CDec(vista.GetRowCellValue(linha, "Valor")))
+                Assert.Equal(11D, CDec(vista.GetRowCellValue(linha, "Percentual1")))
+                Assert.Equal(15D, CDec(vista.GetRowCellValue(linha, "Percentual2")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-135 report 69, Transferência de Produtos: the products moved between tables in the
+    ' period, with their value; not those of another day
+    <Fact>
+    Public Sub Relatorio69TransferenciaDeProdutos()
+        Ambiente.Consulta("INSERT INTO [Transferencia Mesa] ([Quantidade], [Preço], [Nome Produto], [Código Produto], [Loja], [Data Caixa]) VALUES (2, 7.5, 'TESTE I32 REFRIGERANTE', 993269, 1, '" & Dia & "')")
+        Ambiente.Consulta("INSERT INTO [Transferencia Mesa] ([Quantidade], [Preço], [Nome Produto], [Código Produto], [Loja], [Data Caixa]) VALUES (1, 7.5, 'TESTE I32 REFRIGERANTE', 993269, 1, '2026-11-04')")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Transferencia_Produtos)("69",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 REFRIGERANTE").ToList()
+                Assert.Single(linhas)
+                Assert.Equal(15D, CDec(vista.GetRowCellValue(linhas(0), "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-138 report 44, Diferenças de Caixa: the store's register differences of the period, with
+    ' what the system held and what was counted at the closing
+    <Fact>
+    Public Sub Relatorio44DiferencasDeCaixa()
+        Ambiente.Consulta("INSERT INTO [Conciliação de Caixa] ([Loja], [Período], [Nº Fechamento], [Nº Caixa], [Valor Banco Dados], [Valor Apurado], [Tipo Pagamento]) VALUES (1, 'NOITE', 9344, 9332, 100, 95, '1')")
+        Ambiente.Consulta("INSERT INTO [Diferenças de Caixa] ([Loja], [Data Caixa], [Período], [Nº Caixa], [Operador], [Nº Fechamento], [Tipo Pagamento], [Diferença]) VALUES (1, '" & Dia & "', 'NOITE', 9332, 'TESTE I32 CAIXA', 9344, 1, -5)")
+        Ambiente.Consulta("INSERT INTO [Diferenças de Caixa] ([Loja], [Data Caixa], [Período], [Nº Caixa], [Operador], [Nº Fechamento], [Tipo Pagamento], [Diferença]) VALUES (1, '2026-11-04', 'NOITE', 9332, 'TESTE I32 CAIXA', 9344, 1, -7)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Diferencas_Caixa)("44",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CInt(vista.GetRowCellValue(i, "Nº Caixa")) = 9332).ToList()
+                Assert.Single(linhas)
+                Assert.Equal(100D, CDec(vista.GetRowCellValue(linhas(0), "VlrSistema")))
+                Assert.Equal(95D, CDec(vista.GetRowCellValue(linhas(0), "VlrApurado")))
+                Assert.Equal(-5D, CDec(vista.GetRowCellValue(linhas(0), "Diferença")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-135 report 40, Saída de Almoxarifado: the storeroom issues of the period by product, with
+    ' the operator and reason; not the other stock movements
+    <Fact>
+    Public Sub Relatorio40SaidaDeAlmoxarifado()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade]) VALUES (993240, 1, 'TESTE I32 OLEO', 'LT')")
+        For Each saida In {"1, 2, 16", "1, 1, 8", "0, 5, 40"}
+            Ambiente.Consulta("INSERT INTO [Transferencia Estoques] ([Almoxarifado], [Código Produto], [Loja], [Data], [Operador], [Motivo], [Quantidade], [Valor], [Parte Composto], [Almoxarifado Composto]) VALUES (" & saida.Split(","c)(0) & ", 993240, 1, '" & Dia & " 10:00:00', 'TESTE I32 ESTOQUISTA', 'COZINHA', " & saida.Split(","c)(1) & ", " & saida.Split(","c)(2) & ", 0, 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Saida_Almoxarifado)("40",
+            Sub(t)
+                CType(Tela.Membro(t, "chkOperador"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "chkMotivo"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 OLEO")
+                Assert.Equal("TESTE I32 ESTOQUISTA", CStr(vista.GetRowCellValue(linha, "Operador")))
+                Assert.Equal("COZINHA", CStr(vista.GetRowCellValue(linha, "Motivo")))
+                Assert.Equal(3D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
+                Assert.Equal(24D, CDec(vista.GetRowCellValue(linha, "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-135 report 53, Produção e Perdas: the period's production of a product (processed stock
+    ' movements only) with its losses, what remains and their values
+    <Fact>
+    Public Sub Relatorio53ProducaoEPerdas()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade]) VALUES (993253, 1, 'TESTE I32 MASSA FRESCA', 'KG')")
+        For Each producao In {"1, 10, 50, '2'", "0, 4, 20, '0'"}
+            Ambiente.Consulta("INSERT INTO [Transferencia Estoques] ([Processamento], [Código Produto], [Loja], [Data], [Operador], [Quantidade], [Valor], [Preço], [Perdas]) VALUES (" & producao.Split(","c)(0) & ", 993253, 1, '" & Dia & " 09:00:00', 'TESTE I32 COZINHEIRO', " & producao.Split(","c)(1) & ", " & producao.Split(","c)(2) & ", 5, " & producao.Split(","c)(3) & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Producao)("53",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkPerda"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 MASSA FRESCA")
+                Assert.Equal(10D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
+                Assert.Equal(8D, CDec(vista.GetRowCellValue(linha, "Diferença")))
+                Assert.Equal(10D, CDec(vista.GetRowCellValue(linha, "Valor Perda")))
+                Assert.Equal(40D, CDec(vista.GetRowCellValue(linha, "Valor Diferença")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-137 report 80, Comodato/Consignação em Atraso: the store's loaned item whose return date
+    ' has passed, with its days late; not one returned, nor one sold
+    <Fact>
+    Public Sub Relatorio80ComodatoEmAtraso()
+        For Each pedido In {"993280, NULL, 2, 'TESTE I32 CADEIRA'", "993281, '2026-11-02', 2, 'TESTE I32 MESA'", "993282, NULL, 1, 'TESTE I32 TOALHA'"}
+            Dim campos = pedido.Split(","c)
+            Ambiente.Consulta("INSERT INTO [pedido] ([ID_PEDIDO], [Código Loja], [STATUS], [DT_RETORNO_PREVISTO], [DT_RETORNO]) VALUES (" & campos(0) & ", 1, 1, '2026-11-01'," & campos(1) & ")")
+            Ambiente.Consulta("INSERT INTO [pedido_item] ([ID_PEDIDO], [Loja], [ID_TIPO_NOTA], [SEQ_ITEM_PEDIDO], [Código Produto], [Nome Produto]) VALUES (" & campos(0) & ", 1," & campos(2) & ", 1, " & campos(0) & "," & campos(3) & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Comodato_Consignacao_Atraso)("80",
+            Sub(t)
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "NM_PRODUTO")).StartsWith("TESTE I32")).ToList()
+                Assert.Single(linhas)
+                Assert.Equal("TESTE I32 CADEIRA", CStr(vista.GetRowCellValue(linhas(0), "NM_PRODUTO")))
+                Assert.Equal("Comodato", CStr(vista.GetRowCellValue(linhas(0), "MODALIDADE")))
+                Assert.Equal(CInt((Date.Today - New Date(2026, 11, 1)).TotalDays), CInt(vista.GetRowCellValue(linhas(0), "QTD_DIAS_ATRASO")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-140 report 61, Total de Refeições por Empregados: the meals sold in the period to the
+    ' employees of each company (the customer's company), by day
+    <Fact>
+    Public Sub Relatorio61RefeicoesPorEmpresa()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [Nome Empresa]) VALUES (993261, 'TESTE I32 FUNCIONARIO', 1, 'TESTE I32 EMPRESA')")
+        For Each venda In {"2, '" & Dia & " 12:10:00'", "1, '" & Dia & " 13:00:00'", "4, '2026-11-04 12:00:00'"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Composição], [Código Cliente], [Loja Cliente], [Data/Hora Venda]) VALUES (993261, 'TESTE I32 REFEICAO', " & venda.Split(","c)(0) & ", 20, 1, '" & Dia & "', 0, 993261, 1," & venda.Split(","c)(1) & ")")
+        Next
+        ' listed for the stores set up for company meals
+        Config.Config_Geral_Sodexho = True
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Produto_Vendido_Data)("61",
+            Sub(t)
+                CType(Tela.Membro(t, "txtHoraInicio"), DevExpress.XtraEditors.TimeEdit).DateTime = CDate(Dia)
+                CType(Tela.Membro(t, "txtHoraFim"), DevExpress.XtraEditors.TimeEdit).DateTime = CDate(Dia).AddSeconds(86399)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 REFEICAO")
+                Assert.Equal("TESTE I32 EMPRESA", CStr(vista.GetRowCellValue(linha, "Nome Empresa")))
+                Assert.Equal(3D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-136 report 71, Produtos por Cliente: what each customer consumed in the period, with his
+    ' phone; not the parts of products, nor other days
+    <Fact>
+    Public Sub Relatorio71ConsumoPorCliente()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [Telefone]) VALUES (993271, 'TESTE I32 CONSUMIDOR', 1, '5555-7171')")
+        For Each venda In {"2, 0, '" & Dia & "'", "1, 1, '" & Dia & "'", "3, 0, '2026-11-04'"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Unidade], [Quantidade], [Composição], [Data Caixa], [Preço], [Loja], [Código Cliente], [Loja Cliente]) VALUES (993271, 'TESTE I32 PIZZA GRANDE', 'UN', " & venda & ", 30, 1, 993271, 1)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Produtos_Clientes)("71",
+            Sub(t)
+                CType(Tela.Membro(t, "chkTelefone"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Cliente")) = "TESTE I32 CONSUMIDOR")
+                Assert.Equal("TESTE I32 PIZZA GRANDE", CStr(vista.GetRowCellValue(linha, "Nome Produto")))
+                Assert.Equal("5555-7171", CStr(vista.GetRowCellValue(linha, "Telefone")))
+                Assert.Equal(2D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-132 report 13, Gastos com Insumos: the ingredients spent in the period (the parts of the
+    ' products sold), quantity and cost by the purchase unit; courtesies left out when asked
+    <Fact>
+    Public Sub Relatorio13GastosComInsumos()
+        For Each parte In {"3, 0", "1, 1"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Unidade], [Quantidade], [Cortesia], [Preço Compra], [Dividido por], [Composição], [Loja], [Data Caixa]) VALUES (993213, 'TESTE I32 QUEIJO', 'KG', " & parte & ", 12, '4', 1, 1, '" & Dia & "')")
+        Next
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Unidade], [Quantidade], [Cortesia], [Preço Compra], [Dividido por], [Composição], [Loja], [Data Caixa]) VALUES (993214, 'TESTE I32 PIZZA MUSSARELA', 'UN', 1, 0, 12, '1', 0, 1, '" & Dia & "')")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutosInsumos)("13",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkCortesias"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim nomes = Coluna(t, "GridView2", "Nome Produto")
+                Assert.DoesNotContain("TESTE I32 PIZZA MUSSARELA", nomes)
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nome Produto")) = "TESTE I32 QUEIJO")
+                Assert.Equal(3D, CDec(vista.GetRowCellValue(linha, "Quantidade")))
+                Assert.Equal(9D, CDec(vista.GetRowCellValue(linha, "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-130 report 73, Royalties (listed for the franchise group it was made for): a store's daily
+    ' sales of the chosen months in reais and dollars, the royalties due and their taxes
+    <Fact>
+    Public Sub Relatorio73RoyaltiesDoDia()
+        For Each venda In {"2, 0, '2019-02-05'", "1, 1, '2019-02-05'", "3, 0, '2019-03-05'"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Composição], [Data Caixa], [Preço], [Loja]) VALUES (993273, 'TESTE I32 BURRITO', " & venda & ", 100, 1)")
+        Next
+        FuncoesDados.Licenca_Grupo_Multiloja = "TALNELIX"
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_royalties_TalneLix)("73",
+            Sub(t)
+                CType(Tela.Membro(t, "cbMesA"), NumericUpDown).Value = 2
+                CType(Tela.Membro(t, "cbMesB"), NumericUpDown).Value = 2
+                CType(Tela.Membro(t, "cbAno"), NumericUpDown).Value = 2019
+                For Each campo In {"txtDolar=4", "TxtRoyalties=5", "TxtTxBase=1", "TxtCIDE=10", "TxtIOF=0", "TxtIR=15"}
+                    CType(Tela.Membro(t, campo.Split("="c)(0)), Control).Text = campo.Split("="c)(1)
+                Next
+                CType(Tela.Membro(t, "btFiltrar"), Button).PerformClick()
+                Application.DoEvents()
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CInt(vista.GetRowCellValue(i, "Loja")) = 1 AndAlso CInt(vista.GetRowCellValue(i, "Dia")) = 5)
+                Assert.Equal(200D, CDec(vista.GetRowCellValue(linha, "Gross sales (R$)")))
+                Assert.Equal(50D, CDec(vista.GetRowCellValue(linha, "Gross sales (US$)")))
+                Assert.Equal(2.5D, CDec(vista.GetRowCellValue(linha, "Royalties")))
+                Assert.Equal(0.25D, CDec(vista.GetRowCellValue(linha, "CIDE")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-132 report 55, Análise de Produto: the product typed by its code, its inventory counts of
+    ' the period in stock and purchase units
+    <Fact>
+    Public Sub Relatorio55InventariosDoProduto()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade], [Unidade Compra], [Dividido por], [Quantidade Estoque]) VALUES (993255, 1, 'TESTE I32 ARROZ', 'KG', 'FD', '5', 50)")
+        Ambiente.Consulta("INSERT INTO [Inventario] ([Inventário], [Código Produto], [Loja], [Data], [Diferença], [Código Inventario], [Nome Produto]) VALUES ('20', 993255, 1, '" & Dia & "', '-2', 993255, 'TESTE I32 ARROZ')")
+        Ambiente.Consulta("INSERT INTO [Inventario] ([Inventário], [Código Produto], [Loja], [Data], [Diferença], [Código Inventario], [Nome Produto]) VALUES ('30', 993255, 1, '2026-12-01', '0', 993256, 'TESTE I32 ARROZ')")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Analise_Produto_2)("55",
+            Sub(t)
+                Dim codigo = CType(Tela.Membro(t, "txtCodigo"), Control)
+                codigo.Text = "993255"
+                GetType(Control).GetMethod("OnKeyDown", Tela.Flags).Invoke(codigo, {New KeyEventArgs(Keys.Enter)})
+                Assert.Equal("TESTE I32 ARROZ", CType(Tela.Membro(t, "txtNomeProduto"), Control).Text)
+                Filtra(t, CDate("2026-11-01"), CDate("2026-11-30"))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Assert.Equal(1, vista.DataRowCount)
+                Assert.Equal(20D, CDec(vista.GetRowCellValue(0, "Inventário")))
+                Assert.Equal(4D, CDec(vista.GetRowCellValue(0, "Inventário Compra")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-128 report 5, Balancete: the year's takings by payment type in the columns of their
+    ' months, cash less its drops, courtesies left out when asked
+    <Fact>
+    Public Sub Relatorio5BalanceteDasReceitas()
+        For Each recebimento In {"'DINHEIRO', 100", "'SANGRIA DINHEIRO', 10", "'CORTESIA', 20", "'CARTAO', 40"}
+            Ambiente.Consulta("INSERT INTO [Recebimentos] ([Loja], [Data Caixa], [Nº Caixa], [Tipo Pagamento], [Valor Total]) VALUES (1, '2019-03-10', 9332, " & recebimento & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioBalancete)("5",
+            Sub(t)
+                CType(Tela.Membro(t, "txtDataInicio"), NumericUpDown).Value = 2019
+                CType(Tela.Membro(t, "chkSangria"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "ChkSemCortesia"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "btFiltrar"), Button).PerformClick()
+                Application.DoEvents()
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim receitas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Tipo")) = "RECEITAS").ToDictionary(Function(i) CStr(vista.GetRowCellValue(i, "Descrição")), Function(i) CDec(vista.GetRowCellValue(i, "Mar")))
+                Assert.Equal(90D, receitas("DINHEIRO"))
+                Assert.Equal(40D, receitas("CARTAO"))
+                Assert.False(receitas.ContainsKey("CORTESIA"))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-126 report 3, Faturamento: by day and till, the takings of each payment type in its own
+    ' column, cash less its drops, and the total without courtesies
+    <Fact>
+    Public Sub Relatorio3FaturamentoPorTipoDePagamento()
+        For Each recebimento In {"'DINHEIRO', 100", "'SANGRIA DINHEIRO', 10", "'CORTESIA', 20", "'CARTAO', 40"}
+            Ambiente.Consulta("INSERT INTO [Recebimentos] ([Loja], [Data Caixa], [Nº Caixa], [Tipo Pagamento], [Valor Total]) VALUES (1, '" & Dia & "', 9332, " & recebimento & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioFaturamento)("3",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkCaixa"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "chkSangria"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "ChkCortesias"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CInt(vista.GetRowCellValue(i, "Caixa")) = 9332)
+                Assert.Equal(90D, CDec(vista.GetRowCellValue(linha, "DINHEIRO")))
+                Assert.Equal(40D, CDec(vista.GetRowCellValue(linha, "CARTAO")))
+                Assert.Equal(130D, CDec(vista.GetRowCellValue(linha, "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-134 report 37, Comparativo de Contas: the period's payables by account of plan 1, each
+    ' account's share of them and the share it is expected to take
+    <Fact>
+    Public Sub Relatorio37ComparativoDeContas()
+        Ambiente.Consulta("INSERT INTO [Plano de Contas] ([Número Plano], [Nome Conta], [Percentual Esperado], [Operador]) VALUES (1, 'TESTE I32 ALUGUEL', 50, 'ADMINISTRADOR')")
+        For Each conta In {"'TESTE I32 ALUGUEL', 300", "'TESTE I32 LUZ', 100"}
+            Ambiente.Consulta("INSERT INTO [Contas a Pagar] ([Loja], [Deletado], [Compra], [Data Vencimento], [Plano de Contas], [Valor]) VALUES (1, 0, 0, '2019-04-10', " & conta & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioContasaPagarComparativo)("37",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkPlano1"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "CbDataEscolhida"), ComboBox).SelectedItem = "Data Vencimento"
+                Filtra(t, New Date(2019, 4, 1), New Date(2019, 4, 30))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Plano")) = "TESTE I32 ALUGUEL")
+                Assert.Equal(300D, CDec(vista.GetRowCellValue(linha, "Valor")))
+                Assert.Equal(75D, Math.Round(CDec(vista.GetRowCellValue(linha, "Realizado")), 2))
+                Assert.Equal(50D, CDec(vista.GetRowCellValue(linha, "Esperado")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-132 report 14, Acompanhamento Geral da Casa: each day's sales by group, one column a
+    ' group, and the day's total (not the parts of products)
+    <Fact>
+    Public Sub Relatorio14AcompanhamentoPorGrupo()
+        For Each venda In {"'TESTE I32 LANCHES', 2, 10, 0", "'TESTE I32 SUCOS', 1, 5, 0", "'TESTE I32 LANCHES', 4, 1, 1"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Grupo], [Quantidade], [Preço], [Composição], [Loja], [Data Caixa]) VALUES (993214, 'TESTE I32 LANCHE', " & venda & ", 1, '2019-06-10')")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutoAcompanhamento)("14",
+            Sub(t)
+                Filtra(t, New Date(2019, 6, 10), New Date(2019, 6, 10))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Assert.Equal(1, vista.DataRowCount)
+                Assert.Equal(20D, CDec(vista.GetRowCellValue(0, "TESTE I32 LANCHES")))
+                Assert.Equal(5D, CDec(vista.GetRowCellValue(0, "TESTE I32 SUCOS")))
+                Assert.Equal(25D, CDec(vista.GetRowCellValue(0, "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' Meus Relatórios without the report builder's licence: refused with its message, nothing started
+    <Fact>
+    Public Sub MeusRelatoriosSemLicencaRecusa()
+        Licenca_Gerador_Relatorio = False
+        Dim mensagens As New List(Of String)
+        Using caixas As New Timer With {.Interval = 150}
+            AddHandler caixas.Tick, Sub()
+                                        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                            mensagens.Add(CStr(Tela.Membro(f, "msgbox_text")))
+                                            f.Close()
+                                        Next
+                                    End Sub
+            caixas.Start()
+            GetType(FRM_Abertura_Principal).GetMethod("btnMenuMeusRelatoriosGerador_ItemClick", Tela.Flags).Invoke(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FRM_Abertura_Principal)), {Nothing, Nothing})
+        End Using
+        Assert.Equal({"Você não possui permissão para visualizar esses relatórios!"}, mensagens)
+        Assert.DoesNotContain(Process.GetProcesses(), Function(p) LinhaDeComando(p.Id).Contains("GeradorDeRelatorios.exe"))
     End Sub
 
 End Class
