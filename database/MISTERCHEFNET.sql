@@ -5180,7 +5180,6 @@ CREATE TABLE [pedido] (
 [MesaOriginal] varchar(100) NULL,
 [Contador] int IDENTITY(1,1) NOT NULL,
 [Numero Sequencia] int NULL,
-[DT_RETORNO] datetime NULL,
 CONSTRAINT [PK_pedido] PRIMARY KEY ([Contador])
 )
 GO
