@@ -259,11 +259,12 @@ Partial Module FuncoesDados
     ''' </summary>
     ''' <value>Retorna o valor do Input digitado</value>
     Function TelaTecladoInputPadrao(ByVal TextolblOperacao As String, ByVal OperacaoTeclado As String, ByVal AceitaZero As Boolean) As Boolean
-        ' This uses the shared module-level FRM_Teclado, which must already be assigned. The
+        ' This uses the shared module-level FRM_Teclado, made on first use. The
         ' label, operation and zero flag are set again on each call because the instance is
         ' reused.
         TelaTecladoInputPadrao = False
         Try
+            If FRM_Teclado Is Nothing Then FRM_Teclado = New FRM_Teclado_Input_Padrao
             FRM_Teclado.lblOperacao.Text = TextolblOperacao
             FRM_Teclado.OperacaoTeclado = OperacaoTeclado
             FRM_Teclado.AceitaZero = AceitaZero
@@ -292,7 +293,7 @@ Partial Module FuncoesDados
         TecladoQwertyFuncao = False
         Try
 
-
+            If FRM_Query Is Nothing Then FRM_Query = New Frm_Teclado_Querty_Touch
             FRM_Query.OperacaoTeclado = Operacao
             ' ShowDialog throws when the form is already visible, so the shared instance is hidden
             ' first.
