@@ -264,7 +264,7 @@ Partial Module FuncoesDados
         ' reused.
         TelaTecladoInputPadrao = False
         Try
-            If FRM_Teclado Is Nothing Then FRM_Teclado = New FRM_Teclado_Input_Padrao
+            If FRM_Teclado Is Nothing OrElse FRM_Teclado.IsDisposed Then FRM_Teclado = New FRM_Teclado_Input_Padrao
             FRM_Teclado.lblOperacao.Text = TextolblOperacao
             FRM_Teclado.OperacaoTeclado = OperacaoTeclado
             FRM_Teclado.AceitaZero = AceitaZero
@@ -293,7 +293,7 @@ Partial Module FuncoesDados
         TecladoQwertyFuncao = False
         Try
 
-            If FRM_Query Is Nothing Then FRM_Query = New Frm_Teclado_Querty_Touch
+            If FRM_Query Is Nothing OrElse FRM_Query.IsDisposed Then FRM_Query = New Frm_Teclado_Querty_Touch
             FRM_Query.OperacaoTeclado = Operacao
             ' ShowDialog throws when the form is already visible, so the shared instance is hidden
             ' first.
