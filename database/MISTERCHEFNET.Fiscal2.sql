@@ -78,3 +78,262 @@ AS
 INSERT INTO [Nº NFD Atual] ([Data]) VALUES (GETDATE())
 SELECT MAX([Nº NFD Atual]) AS [Nº NFD Atual] FROM [Nº NFD Atual]
 GO
+CREATE PROCEDURE [LivrosFicais_From_MapaResumo_Insert]
+@CRZ int = NULL,
+@Loja int = NULL,
+@NumeroSerieECF varchar(100) = NULL,
+@DataMovimento datetime = NULL
+AS
+-- the fiscal books' line of one Z reduction (FRM_Cadastro_Ultima_Z), made from its summary map:
+-- the grand totals before and after the day, the day's net sales, the exempt, untaxed, ISS,
+-- cancelled and substituted totals, and the ICMS rates of the first eight partial totalizers
+-- ('T') with their base and tax; [Contador Z Final] is the counter before this reduction, the one
+-- the screen looks for before it generates the books again
+INSERT INTO [Livros Fiscais] ([Nº ECF Estabelecimento], [Nº Serie ECF], [Data Movimento], [Data Operação], [coo final], [Contador Z Final], [tg inicial], [tg final], [Valor Contabil], [Isento], [Nao Tributado], [ISS], [Cancelamentos], [Base Tributada], [Base Retencao 1], [Aliquota 1], [Base ICMS 1], [Valor ICMS 1], [Aliquota 2], [Base ICMS 2], [Valor ICMS 2], [Aliquota 3], [Base ICMS 3], [Valor ICMS 3], [Aliquota 4], [Base ICMS 4], [Valor ICMS 4], [Aliquota 5], [Base ICMS 5], [Valor ICMS 5], [Aliquota 6], [Base ICMS 6], [Valor ICMS 6], [Aliquota 7], [Base ICMS 7], [Valor ICMS 7], [Aliquota 8], [Base ICMS 8], [Valor ICMS 8], [Loja], [Nº Caixa], [Manual], [Gravar em Moviment])
+SELECT CAST(M.[Nº ECF] AS varchar(100)),
+M.[Nº Serie ECF],
+M.[Data Movimento],
+GETDATE(),
+CAST(M.[COO] AS varchar(100)),
+@CRZ - 1,
+ISNULL(M.[Totalizador Geral], 0) - ISNULL(CAST(NULLIF(REPLACE(M.[Venda Bruta], ',', '.'), '') AS decimal(18,4)), 0),
+CAST(M.[Totalizador Geral] AS varchar(100)),
+CAST(NULLIF(REPLACE(M.[Venda Líquida], ',', '.'), '') AS decimal(18,4)),
+M.[Totalizador de Insencao de ICMS],
+M.[Totalizador de Nao Incidencia de ICMS],
+CASE WHEN M.[Tipo TP 01] = 'S' THEN ISNULL(M.[Base Calculo TP 01], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 02] = 'S' THEN ISNULL(M.[Base Calculo TP 02], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 03] = 'S' THEN ISNULL(M.[Base Calculo TP 03], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 04] = 'S' THEN ISNULL(M.[Base Calculo TP 04], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 05] = 'S' THEN ISNULL(M.[Base Calculo TP 05], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 06] = 'S' THEN ISNULL(M.[Base Calculo TP 06], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 07] = 'S' THEN ISNULL(M.[Base Calculo TP 07], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 08] = 'S' THEN ISNULL(M.[Base Calculo TP 08], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 09] = 'S' THEN ISNULL(M.[Base Calculo TP 09], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 10] = 'S' THEN ISNULL(M.[Base Calculo TP 10], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 11] = 'S' THEN ISNULL(M.[Base Calculo TP 11], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 12] = 'S' THEN ISNULL(M.[Base Calculo TP 12], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 13] = 'S' THEN ISNULL(M.[Base Calculo TP 13], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 14] = 'S' THEN ISNULL(M.[Base Calculo TP 14], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 15] = 'S' THEN ISNULL(M.[Base Calculo TP 15], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 16] = 'S' THEN ISNULL(M.[Base Calculo TP 16], 0) ELSE 0 END,
+M.[Totalizador de Cancelamentos em ICMS],
+CASE WHEN M.[Tipo TP 01] = 'T' THEN ISNULL(M.[Base Calculo TP 01], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 02] = 'T' THEN ISNULL(M.[Base Calculo TP 02], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 03] = 'T' THEN ISNULL(M.[Base Calculo TP 03], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 04] = 'T' THEN ISNULL(M.[Base Calculo TP 04], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 05] = 'T' THEN ISNULL(M.[Base Calculo TP 05], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 06] = 'T' THEN ISNULL(M.[Base Calculo TP 06], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 07] = 'T' THEN ISNULL(M.[Base Calculo TP 07], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 08] = 'T' THEN ISNULL(M.[Base Calculo TP 08], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 09] = 'T' THEN ISNULL(M.[Base Calculo TP 09], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 10] = 'T' THEN ISNULL(M.[Base Calculo TP 10], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 11] = 'T' THEN ISNULL(M.[Base Calculo TP 11], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 12] = 'T' THEN ISNULL(M.[Base Calculo TP 12], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 13] = 'T' THEN ISNULL(M.[Base Calculo TP 13], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 14] = 'T' THEN ISNULL(M.[Base Calculo TP 14], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 15] = 'T' THEN ISNULL(M.[Base Calculo TP 15], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 16] = 'T' THEN ISNULL(M.[Base Calculo TP 16], 0) ELSE 0 END,
+M.[Totalizador de Substituicao Tributaria de ICMS],
+CASE WHEN M.[Tipo TP 01] = 'T' THEN CAST(NULLIF(REPLACE(M.[TP 01], ',', '.'), '') AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 01] = 'T' THEN M.[Base Calculo TP 01] END,
+CASE WHEN M.[Tipo TP 01] = 'T' THEN CAST(ROUND(ISNULL(M.[Base Calculo TP 01], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 01], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 02] = 'T' THEN CAST(NULLIF(REPLACE(M.[TP 02], ',', '.'), '') AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 02] = 'T' THEN M.[Base Calculo TP 02] END,
+CASE WHEN M.[Tipo TP 02] = 'T' THEN CAST(ROUND(ISNULL(M.[Base Calculo TP 02], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 02], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 03] = 'T' THEN CAST(NULLIF(REPLACE(M.[TP 03], ',', '.'), '') AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 03] = 'T' THEN M.[Base Calculo TP 03] END,
+CASE WHEN M.[Tipo TP 03] = 'T' THEN CAST(ROUND(ISNULL(M.[Base Calculo TP 03], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 03], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 04] = 'T' THEN CAST(NULLIF(REPLACE(M.[TP 04], ',', '.'), '') AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 04] = 'T' THEN M.[Base Calculo TP 04] END,
+CASE WHEN M.[Tipo TP 04] = 'T' THEN CAST(ROUND(ISNULL(M.[Base Calculo TP 04], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 04], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 05] = 'T' THEN CAST(NULLIF(REPLACE(M.[TP 05], ',', '.'), '') AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 05] = 'T' THEN M.[Base Calculo TP 05] END,
+CASE WHEN M.[Tipo TP 05] = 'T' THEN CAST(ROUND(ISNULL(M.[Base Calculo TP 05], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 05], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 06] = 'T' THEN CAST(NULLIF(REPLACE(M.[TP 06], ',', '.'), '') AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 06] = 'T' THEN M.[Base Calculo TP 06] END,
+CASE WHEN M.[Tipo TP 06] = 'T' THEN CAST(ROUND(ISNULL(M.[Base Calculo TP 06], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 06], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 07] = 'T' THEN CAST(NULLIF(REPLACE(M.[TP 07], ',', '.'), '') AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 07] = 'T' THEN M.[Base Calculo TP 07] END,
+CASE WHEN M.[Tipo TP 07] = 'T' THEN CAST(ROUND(ISNULL(M.[Base Calculo TP 07], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 07], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 08] = 'T' THEN CAST(NULLIF(REPLACE(M.[TP 08], ',', '.'), '') AS decimal(18,4)) END,
+CASE WHEN M.[Tipo TP 08] = 'T' THEN M.[Base Calculo TP 08] END,
+CASE WHEN M.[Tipo TP 08] = 'T' THEN CAST(ROUND(ISNULL(M.[Base Calculo TP 08], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 08], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) AS decimal(18,4)) END,
+@Loja,
+M.[Nº Caixa],
+0,
+0
+FROM [Mapa Resumo] M
+WHERE M.[CRZ] = @CRZ AND M.[Nº Loja] = @Loja AND M.[Nº Serie ECF] = @NumeroSerieECF AND M.[Data Movimento] = @DataMovimento
+GO
+CREATE PROCEDURE [SPED_CORRIGE_DESCONTO]
+@Loja int = NULL,
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@NumeroSerieECF varchar(100) = NULL
+AS
+-- each receipt's subtotal discount spread over its items in proportion to their net value, cut to the
+-- cent, and what the cuts leave given to the item of the highest gross value (the SPED Fiscal's
+-- C425/C470 read the items' share): the receipts of the printer reduced in the period (up to the
+-- last COO of its reductions, from the one before the period) and those not yet moved to the
+-- main tables
+DECLARE @CRZMin int, @CRZMax int, @COOFim int
+DECLARE @Restos TABLE ([COO] int, [Numero Item] int, [Resto] decimal(18,4))
+SELECT @CRZMin = MIN([CRZ]) - 1, @CRZMax = MAX([CRZ]) FROM [Mapa Resumo]
+WHERE [Nº Loja] = @Loja AND [Data Movimento] BETWEEN @DataInicio AND @DataFim AND [Nº Serie ECF] = @NumeroSerieECF
+SELECT @COOFim = MAX([COO]) FROM [Mapa Resumo]
+WHERE [Nº Loja] = @Loja AND [CRZ] BETWEEN @CRZMin AND @CRZMax AND [Nº Serie ECF] = @NumeroSerieECF
+UPDATE I SET I.[DESCONTO] = CAST(ROUND(E.[DESCONTO SUBTOTAL] * ((I.[Quantidade] * I.[Valor Liquido]) / E.[SUBTOTAL DOCUMENTO]), 2, 1) AS money)
+FROM [ECF Item Log] I INNER JOIN [ECF Log] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[DESCONTO SUBTOTAL] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND E.[coo] <= @COOFim AND I.[Cancelado] = 'N'
+DELETE FROM @Restos
+INSERT INTO @Restos ([COO], [Numero Item], [Resto])
+SELECT I.[COO], MIN(I.[Numero Item]), MAX(E.[DESCONTO SUBTOTAL]) - MAX(S.[Soma])
+FROM [ECF Item Log] I INNER JOIN [ECF Log] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+INNER JOIN (SELECT [COO], SUM([DESCONTO]) AS [Soma] FROM [ECF Item Log] WHERE [Nº Serie ECF] = @NumeroSerieECF AND [Nº Loja] = @Loja AND [Cancelado] = 'N' GROUP BY [COO]) S ON S.[COO] = I.[COO]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[DESCONTO SUBTOTAL] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND E.[coo] <= @COOFim AND I.[Cancelado] = 'N'
+AND NOT EXISTS (SELECT * FROM [ECF Item Log] X WHERE X.[COO] = I.[COO] AND X.[Nº Serie ECF] = I.[Nº Serie ECF] AND X.[Nº Loja] = I.[Nº Loja] AND X.[Cancelado] = 'N'
+                AND X.[Quantidade] * X.[Valor Unitario] > I.[Quantidade] * I.[Valor Unitario])
+GROUP BY I.[COO]
+UPDATE I SET I.[DESCONTO] = I.[DESCONTO] + R.[Resto]
+FROM [ECF Item Log] I INNER JOIN @Restos R ON R.[COO] = I.[COO] AND R.[Numero Item] = I.[Numero Item]
+WHERE I.[Nº Serie ECF] = @NumeroSerieECF AND I.[Nº Loja] = @Loja AND I.[Cancelado] = 'N' AND R.[Resto] > 0
+UPDATE I SET I.[DESCONTO] = CAST(ROUND(E.[DESCONTO SUBTOTAL] * ((I.[Quantidade] * I.[Valor Liquido]) / E.[SUBTOTAL DOCUMENTO]), 2, 1) AS money)
+FROM [ECF Item Log Local] I INNER JOIN [ECF Log Local] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[DESCONTO SUBTOTAL] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND I.[Cancelado] = 'N'
+DELETE FROM @Restos
+INSERT INTO @Restos ([COO], [Numero Item], [Resto])
+SELECT I.[COO], MIN(I.[Numero Item]), MAX(E.[DESCONTO SUBTOTAL]) - MAX(S.[Soma])
+FROM [ECF Item Log Local] I INNER JOIN [ECF Log Local] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+INNER JOIN (SELECT [COO], SUM([DESCONTO]) AS [Soma] FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = @NumeroSerieECF AND [Nº Loja] = @Loja AND [Cancelado] = 'N' GROUP BY [COO]) S ON S.[COO] = I.[COO]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[DESCONTO SUBTOTAL] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND I.[Cancelado] = 'N'
+AND NOT EXISTS (SELECT * FROM [ECF Item Log Local] X WHERE X.[COO] = I.[COO] AND X.[Nº Serie ECF] = I.[Nº Serie ECF] AND X.[Nº Loja] = I.[Nº Loja] AND X.[Cancelado] = 'N'
+                AND X.[Quantidade] * X.[Valor Unitario] > I.[Quantidade] * I.[Valor Unitario])
+GROUP BY I.[COO]
+UPDATE I SET I.[DESCONTO] = I.[DESCONTO] + R.[Resto]
+FROM [ECF Item Log Local] I INNER JOIN @Restos R ON R.[COO] = I.[COO] AND R.[Numero Item] = I.[Numero Item]
+WHERE I.[Nº Serie ECF] = @NumeroSerieECF AND I.[Nº Loja] = @Loja AND I.[Cancelado] = 'N' AND R.[Resto] > 0
+GO
+CREATE PROCEDURE [SPED_CORRIGE_ACRESCIMO]
+@Loja int = NULL,
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@NumeroSerieECF varchar(100) = NULL
+AS
+-- each receipt's subtotal surcharge spread over its items in proportion to their net value, cut to the
+-- cent, and what the cuts leave given to the item of the highest gross value (the SPED Fiscal's
+-- C425/C470 read the items' share): the receipts of the printer reduced in the period (up to the
+-- last COO of its reductions, from the one before the period) and those not yet moved to the
+-- main tables
+DECLARE @CRZMin int, @CRZMax int, @COOFim int
+DECLARE @Restos TABLE ([COO] int, [Numero Item] int, [Resto] decimal(18,4))
+SELECT @CRZMin = MIN([CRZ]) - 1, @CRZMax = MAX([CRZ]) FROM [Mapa Resumo]
+WHERE [Nº Loja] = @Loja AND [Data Movimento] BETWEEN @DataInicio AND @DataFim AND [Nº Serie ECF] = @NumeroSerieECF
+SELECT @COOFim = MAX([COO]) FROM [Mapa Resumo]
+WHERE [Nº Loja] = @Loja AND [CRZ] BETWEEN @CRZMin AND @CRZMax AND [Nº Serie ECF] = @NumeroSerieECF
+UPDATE I SET I.[ACRESCIMO] = CAST(ROUND(E.[Acrescimo Subtotal] * ((I.[Quantidade] * I.[Valor Liquido]) / E.[SUBTOTAL DOCUMENTO]), 2, 1) AS money)
+FROM [ECF Item Log] I INNER JOIN [ECF Log] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[Acrescimo Subtotal] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND E.[coo] <= @COOFim AND I.[Cancelado] = 'N'
+DELETE FROM @Restos
+INSERT INTO @Restos ([COO], [Numero Item], [Resto])
+SELECT I.[COO], MIN(I.[Numero Item]), MAX(E.[Acrescimo Subtotal]) - MAX(S.[Soma])
+FROM [ECF Item Log] I INNER JOIN [ECF Log] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+INNER JOIN (SELECT [COO], SUM([ACRESCIMO]) AS [Soma] FROM [ECF Item Log] WHERE [Nº Serie ECF] = @NumeroSerieECF AND [Nº Loja] = @Loja AND [Cancelado] = 'N' GROUP BY [COO]) S ON S.[COO] = I.[COO]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[Acrescimo Subtotal] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND E.[coo] <= @COOFim AND I.[Cancelado] = 'N'
+AND NOT EXISTS (SELECT * FROM [ECF Item Log] X WHERE X.[COO] = I.[COO] AND X.[Nº Serie ECF] = I.[Nº Serie ECF] AND X.[Nº Loja] = I.[Nº Loja] AND X.[Cancelado] = 'N'
+                AND X.[Quantidade] * X.[Valor Unitario] > I.[Quantidade] * I.[Valor Unitario])
+GROUP BY I.[COO]
+UPDATE I SET I.[ACRESCIMO] = I.[ACRESCIMO] + R.[Resto]
+FROM [ECF Item Log] I INNER JOIN @Restos R ON R.[COO] = I.[COO] AND R.[Numero Item] = I.[Numero Item]
+WHERE I.[Nº Serie ECF] = @NumeroSerieECF AND I.[Nº Loja] = @Loja AND I.[Cancelado] = 'N' AND R.[Resto] > 0
+UPDATE I SET I.[ACRESCIMO] = CAST(ROUND(E.[Acrescimo Subtotal] * ((I.[Quantidade] * I.[Valor Liquido]) / E.[SUBTOTAL DOCUMENTO]), 2, 1) AS money)
+FROM [ECF Item Log Local] I INNER JOIN [ECF Log Local] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[Acrescimo Subtotal] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND I.[Cancelado] = 'N'
+DELETE FROM @Restos
+INSERT INTO @Restos ([COO], [Numero Item], [Resto])
+SELECT I.[COO], MIN(I.[Numero Item]), MAX(E.[Acrescimo Subtotal]) - MAX(S.[Soma])
+FROM [ECF Item Log Local] I INNER JOIN [ECF Log Local] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+INNER JOIN (SELECT [COO], SUM([ACRESCIMO]) AS [Soma] FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = @NumeroSerieECF AND [Nº Loja] = @Loja AND [Cancelado] = 'N' GROUP BY [COO]) S ON S.[COO] = I.[COO]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[Acrescimo Subtotal] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND I.[Cancelado] = 'N'
+AND NOT EXISTS (SELECT * FROM [ECF Item Log Local] X WHERE X.[COO] = I.[COO] AND X.[Nº Serie ECF] = I.[Nº Serie ECF] AND X.[Nº Loja] = I.[Nº Loja] AND X.[Cancelado] = 'N'
+                AND X.[Quantidade] * X.[Valor Unitario] > I.[Quantidade] * I.[Valor Unitario])
+GROUP BY I.[COO]
+UPDATE I SET I.[ACRESCIMO] = I.[ACRESCIMO] + R.[Resto]
+FROM [ECF Item Log Local] I INNER JOIN @Restos R ON R.[COO] = I.[COO] AND R.[Numero Item] = I.[Numero Item]
+WHERE I.[Nº Serie ECF] = @NumeroSerieECF AND I.[Nº Loja] = @Loja AND I.[Cancelado] = 'N' AND R.[Resto] > 0
+GO
+CREATE PROCEDURE [SPED_CORRIGE_ACRESCIMO_DESCONTO]
+@Loja int = NULL,
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@NumeroSerieECF varchar(100) = NULL,
+@MarcaECF varchar(100) = NULL
+AS
+-- each receipt's subtotal discount and surcharge spread over its items in proportion to their net value, cut to the
+-- cent, and what the cuts leave given to the item of the highest gross value (the SPED Fiscal's
+-- C425/C470 read the items' share): the receipts of the printer reduced in the period (up to the
+-- last COO of its reductions, from the one before the period) and those not yet moved to the
+-- main tables
+-- (the reductions of the printer of this serial and brand)
+DECLARE @CRZMin int, @CRZMax int, @COOFim int
+DECLARE @Restos TABLE ([COO] int, [Numero Item] int, [Resto] decimal(18,4))
+SELECT @CRZMin = MIN([CRZ]) - 1, @CRZMax = MAX([CRZ]) FROM [Mapa Resumo]
+WHERE [Nº Loja] = @Loja AND [Data Movimento] BETWEEN @DataInicio AND @DataFim AND [Nº Serie ECF] = @NumeroSerieECF AND [Marca ECF] = @MarcaECF
+SELECT @COOFim = MAX([COO]) FROM [Mapa Resumo]
+WHERE [Nº Loja] = @Loja AND [CRZ] BETWEEN @CRZMin AND @CRZMax AND [Nº Serie ECF] = @NumeroSerieECF AND [Marca ECF] = @MarcaECF
+UPDATE I SET I.[DESCONTO] = CAST(ROUND(E.[DESCONTO SUBTOTAL] * ((I.[Quantidade] * I.[Valor Liquido]) / E.[SUBTOTAL DOCUMENTO]), 2, 1) AS money)
+FROM [ECF Item Log] I INNER JOIN [ECF Log] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[DESCONTO SUBTOTAL] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND E.[coo] <= @COOFim AND I.[Cancelado] = 'N'
+DELETE FROM @Restos
+INSERT INTO @Restos ([COO], [Numero Item], [Resto])
+SELECT I.[COO], MIN(I.[Numero Item]), MAX(E.[DESCONTO SUBTOTAL]) - MAX(S.[Soma])
+FROM [ECF Item Log] I INNER JOIN [ECF Log] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+INNER JOIN (SELECT [COO], SUM([DESCONTO]) AS [Soma] FROM [ECF Item Log] WHERE [Nº Serie ECF] = @NumeroSerieECF AND [Nº Loja] = @Loja AND [Cancelado] = 'N' GROUP BY [COO]) S ON S.[COO] = I.[COO]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[DESCONTO SUBTOTAL] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND E.[coo] <= @COOFim AND I.[Cancelado] = 'N'
+AND NOT EXISTS (SELECT * FROM [ECF Item Log] X WHERE X.[COO] = I.[COO] AND X.[Nº Serie ECF] = I.[Nº Serie ECF] AND X.[Nº Loja] = I.[Nº Loja] AND X.[Cancelado] = 'N'
+                AND X.[Quantidade] * X.[Valor Unitario] > I.[Quantidade] * I.[Valor Unitario])
+GROUP BY I.[COO]
+UPDATE I SET I.[DESCONTO] = I.[DESCONTO] + R.[Resto]
+FROM [ECF Item Log] I INNER JOIN @Restos R ON R.[COO] = I.[COO] AND R.[Numero Item] = I.[Numero Item]
+WHERE I.[Nº Serie ECF] = @NumeroSerieECF AND I.[Nº Loja] = @Loja AND I.[Cancelado] = 'N' AND R.[Resto] > 0
+UPDATE I SET I.[DESCONTO] = CAST(ROUND(E.[DESCONTO SUBTOTAL] * ((I.[Quantidade] * I.[Valor Liquido]) / E.[SUBTOTAL DOCUMENTO]), 2, 1) AS money)
+FROM [ECF Item Log Local] I INNER JOIN [ECF Log Local] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[DESCONTO SUBTOTAL] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND I.[Cancelado] = 'N'
+DELETE FROM @Restos
+INSERT INTO @Restos ([COO], [Numero Item], [Resto])
+SELECT I.[COO], MIN(I.[Numero Item]), MAX(E.[DESCONTO SUBTOTAL]) - MAX(S.[Soma])
+FROM [ECF Item Log Local] I INNER JOIN [ECF Log Local] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+INNER JOIN (SELECT [COO], SUM([DESCONTO]) AS [Soma] FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = @NumeroSerieECF AND [Nº Loja] = @Loja AND [Cancelado] = 'N' GROUP BY [COO]) S ON S.[COO] = I.[COO]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[DESCONTO SUBTOTAL] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND I.[Cancelado] = 'N'
+AND NOT EXISTS (SELECT * FROM [ECF Item Log Local] X WHERE X.[COO] = I.[COO] AND X.[Nº Serie ECF] = I.[Nº Serie ECF] AND X.[Nº Loja] = I.[Nº Loja] AND X.[Cancelado] = 'N'
+                AND X.[Quantidade] * X.[Valor Unitario] > I.[Quantidade] * I.[Valor Unitario])
+GROUP BY I.[COO]
+UPDATE I SET I.[DESCONTO] = I.[DESCONTO] + R.[Resto]
+FROM [ECF Item Log Local] I INNER JOIN @Restos R ON R.[COO] = I.[COO] AND R.[Numero Item] = I.[Numero Item]
+WHERE I.[Nº Serie ECF] = @NumeroSerieECF AND I.[Nº Loja] = @Loja AND I.[Cancelado] = 'N' AND R.[Resto] > 0
+UPDATE I SET I.[ACRESCIMO] = CAST(ROUND(E.[Acrescimo Subtotal] * ((I.[Quantidade] * I.[Valor Liquido]) / E.[SUBTOTAL DOCUMENTO]), 2, 1) AS money)
+FROM [ECF Item Log] I INNER JOIN [ECF Log] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[Acrescimo Subtotal] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND E.[coo] <= @COOFim AND I.[Cancelado] = 'N'
+DELETE FROM @Restos
+INSERT INTO @Restos ([COO], [Numero Item], [Resto])
+SELECT I.[COO], MIN(I.[Numero Item]), MAX(E.[Acrescimo Subtotal]) - MAX(S.[Soma])
+FROM [ECF Item Log] I INNER JOIN [ECF Log] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+INNER JOIN (SELECT [COO], SUM([ACRESCIMO]) AS [Soma] FROM [ECF Item Log] WHERE [Nº Serie ECF] = @NumeroSerieECF AND [Nº Loja] = @Loja AND [Cancelado] = 'N' GROUP BY [COO]) S ON S.[COO] = I.[COO]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[Acrescimo Subtotal] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND E.[coo] <= @COOFim AND I.[Cancelado] = 'N'
+AND NOT EXISTS (SELECT * FROM [ECF Item Log] X WHERE X.[COO] = I.[COO] AND X.[Nº Serie ECF] = I.[Nº Serie ECF] AND X.[Nº Loja] = I.[Nº Loja] AND X.[Cancelado] = 'N'
+                AND X.[Quantidade] * X.[Valor Unitario] > I.[Quantidade] * I.[Valor Unitario])
+GROUP BY I.[COO]
+UPDATE I SET I.[ACRESCIMO] = I.[ACRESCIMO] + R.[Resto]
+FROM [ECF Item Log] I INNER JOIN @Restos R ON R.[COO] = I.[COO] AND R.[Numero Item] = I.[Numero Item]
+WHERE I.[Nº Serie ECF] = @NumeroSerieECF AND I.[Nº Loja] = @Loja AND I.[Cancelado] = 'N' AND R.[Resto] > 0
+UPDATE I SET I.[ACRESCIMO] = CAST(ROUND(E.[Acrescimo Subtotal] * ((I.[Quantidade] * I.[Valor Liquido]) / E.[SUBTOTAL DOCUMENTO]), 2, 1) AS money)
+FROM [ECF Item Log Local] I INNER JOIN [ECF Log Local] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[Acrescimo Subtotal] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND I.[Cancelado] = 'N'
+DELETE FROM @Restos
+INSERT INTO @Restos ([COO], [Numero Item], [Resto])
+SELECT I.[COO], MIN(I.[Numero Item]), MAX(E.[Acrescimo Subtotal]) - MAX(S.[Soma])
+FROM [ECF Item Log Local] I INNER JOIN [ECF Log Local] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Nº Loja] = I.[Nº Loja]
+INNER JOIN (SELECT [COO], SUM([ACRESCIMO]) AS [Soma] FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = @NumeroSerieECF AND [Nº Loja] = @Loja AND [Cancelado] = 'N' GROUP BY [COO]) S ON S.[COO] = I.[COO]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja AND E.[DATA MOVIMENTO] >= @DataInicio AND E.[Acrescimo Subtotal] > 0 AND E.[Cancelado] = 'N' AND E.[SUBTOTAL DOCUMENTO] <> 0 AND I.[Cancelado] = 'N'
+AND NOT EXISTS (SELECT * FROM [ECF Item Log Local] X WHERE X.[COO] = I.[COO] AND X.[Nº Serie ECF] = I.[Nº Serie ECF] AND X.[Nº Loja] = I.[Nº Loja] AND X.[Cancelado] = 'N'
+                AND X.[Quantidade] * X.[Valor Unitario] > I.[Quantidade] * I.[Valor Unitario])
+GROUP BY I.[COO]
+UPDATE I SET I.[ACRESCIMO] = I.[ACRESCIMO] + R.[Resto]
+FROM [ECF Item Log Local] I INNER JOIN @Restos R ON R.[COO] = I.[COO] AND R.[Numero Item] = I.[Numero Item]
+WHERE I.[Nº Serie ECF] = @NumeroSerieECF AND I.[Nº Loja] = @Loja AND I.[Cancelado] = 'N' AND R.[Resto] > 0
+GO
+CREATE PROCEDURE [SPED_TrocaServicoAcrescimo]
+@Loja int = NULL,
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@NumeroSerieECF varchar(100) = NULL
+AS
+-- the service charge sold as item 999 becomes its receipt's subtotal surcharge, and the item
+-- leaves the printer's items (its serial cut) so that the SPED Fiscal does not list it
+UPDATE E SET E.[Acrescimo Subtotal] = ISNULL(E.[Acrescimo Subtotal], 0) + S.[Valor]
+FROM [ECF Log] E INNER JOIN (SELECT [COO], SUM([Quantidade] * [Valor Unitario]) AS [Valor] FROM [ECF Item Log]
+    WHERE [Nº Serie ECF] = @NumeroSerieECF AND [Código Item] = 999 AND [Data Movimento] BETWEEN @DataInicio AND @DataFim
+    AND [Cupom Fiscal] = 1 AND [Nº Loja] = @Loja GROUP BY [COO]) S ON S.[COO] = E.[coo]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja
+UPDATE [ECF Item Log] SET [Nº Serie ECF] = SUBSTRING([Nº Serie ECF], 3, 18)
+WHERE [Nº Serie ECF] = @NumeroSerieECF AND [Código Item] = 999 AND [Data Movimento] BETWEEN @DataInicio AND @DataFim
+AND [Cupom Fiscal] = 1 AND [Nº Loja] = @Loja
+UPDATE E SET E.[Acrescimo Subtotal] = ISNULL(E.[Acrescimo Subtotal], 0) + S.[Valor]
+FROM [ECF Log Local] E INNER JOIN (SELECT [COO], SUM([Quantidade] * [Valor Unitario]) AS [Valor] FROM [ECF Item Log Local]
+    WHERE [Nº Serie ECF] = @NumeroSerieECF AND [Código Item] = 999 AND [Data Movimento] BETWEEN @DataInicio AND @DataFim
+    AND [Cupom Fiscal] = 1 AND [Nº Loja] = @Loja GROUP BY [COO]) S ON S.[COO] = E.[coo]
+WHERE E.[Nº Serie ECF] = @NumeroSerieECF AND E.[Nº Loja] = @Loja
+UPDATE [ECF Item Log Local] SET [Nº Serie ECF] = SUBSTRING([Nº Serie ECF], 3, 18)
+WHERE [Nº Serie ECF] = @NumeroSerieECF AND [Código Item] = 999 AND [Data Movimento] BETWEEN @DataInicio AND @DataFim
+AND [Cupom Fiscal] = 1 AND [Nº Loja] = @Loja
+GO
