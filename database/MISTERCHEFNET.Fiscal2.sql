@@ -337,3 +337,109 @@ UPDATE [ECF Item Log Local] SET [Nº Serie ECF] = SUBSTRING([Nº Serie ECF], 3, 
 WHERE [Nº Serie ECF] = @NumeroSerieECF AND [Código Item] = 999 AND [Data Movimento] BETWEEN @DataInicio AND @DataFim
 AND [Cupom Fiscal] = 1 AND [Nº Loja] = @Loja
 GO
+CREATE PROCEDURE [SPED_Retorna_C425]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@COOInicial int = NULL,
+@COOFinal int = NULL,
+@Loja int = NULL,
+@TipoTributo varchar(20) = NULL,
+@TotalizadorST varchar(10) = NULL,
+@NumeroSerieECF varchar(100) = NULL,
+@NumeroECF int = NULL
+AS
+-- C425: the items of one Z reduction's totalizer (the printer's receipts from the COO after the
+-- reduction before it to the reduction's COO, of the movement day from @DataInicio to the day
+-- before @DataFim): a rate totalizer as its tax letter and rate ('T18.00'), or with no rate the
+-- substitution, exempt or untaxed totalizer ('F', 'I', 'N'); each item's quantity and net value
+-- with the discount and surcharge spread over it (SPED_CORRIGE_*), at least one cent; the item
+-- log keeps no PIS/COFINS of the receipts, written as zero
+SELECT T.[Código Item], SUM(T.[Quantidade]) AS [Quantidade], T.[Unidade],
+CASE WHEN CAST(SUM(ROUND(T.[Quantidade] * T.[Valor Liquido] - ISNULL(T.[DESCONTO], 0) + ISNULL(T.[ACRESCIMO], 0), 2)) AS money) <= 0 THEN CAST(0.01 AS money)
+ELSE CAST(SUM(ROUND(T.[Quantidade] * T.[Valor Liquido] - ISNULL(T.[DESCONTO], 0) + ISNULL(T.[ACRESCIMO], 0), 2)) AS money) END AS [Valor Liquido],
+CAST(0 AS money) AS [VL_PIS], CAST(0 AS money) AS [VL_COFINS]
+FROM (SELECT I.[Código Item], I.[Quantidade], I.[Unidade], I.[Valor Liquido], I.[DESCONTO], I.[ACRESCIMO]
+    FROM [ECF Item Log] I INNER JOIN [ECF Log] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Data Movimento] = I.[Data Movimento]
+    WHERE I.[Nº Serie ECF] = @NumeroSerieECF AND I.[Nº ECF] = @NumeroECF AND I.[Nº Loja] = @Loja AND I.[Cancelado] = 'N' AND E.[Cancelado] = 'N' AND E.[Total Documento] > 0 AND (I.[Cupom Fiscal] = 1 OR I.[CNFM] = 1)
+    AND I.[COO] >= @COOInicial AND I.[COO] <= @COOFinal AND I.[Data Movimento] >= @DataInicio AND I.[Data Movimento] < @DataFim
+    AND ((ISNULL(@TipoTributo, '') <> '' AND I.[Tributo] = LEFT(@TipoTributo, 1) AND I.[Aliquota] = CAST(NULLIF(SUBSTRING(@TipoTributo, 2, 20), '') AS decimal(18,4)))
+      OR (ISNULL(@TipoTributo, '') = '' AND @TotalizadorST IN ('F', 'I', 'N') AND I.[Tributo] = @TotalizadorST))
+    UNION ALL
+    SELECT I.[Código Item], I.[Quantidade], I.[Unidade], I.[Valor Liquido], I.[DESCONTO], I.[ACRESCIMO]
+    FROM [ECF Item Log Local] I INNER JOIN [ECF Log Local] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Data Movimento] = I.[Data Movimento]
+    WHERE I.[Nº Serie ECF] = @NumeroSerieECF AND I.[Nº ECF] = @NumeroECF AND I.[Nº Loja] = @Loja AND I.[Cancelado] = 'N' AND E.[Cancelado] = 'N' AND E.[Total Documento] > 0 AND (I.[Cupom Fiscal] = 1 OR I.[CNFM] = 1)
+    AND I.[COO] >= @COOInicial AND I.[COO] <= @COOFinal AND I.[Data Movimento] >= @DataInicio AND I.[Data Movimento] < @DataFim
+    AND ((ISNULL(@TipoTributo, '') <> '' AND I.[Tributo] = LEFT(@TipoTributo, 1) AND I.[Aliquota] = CAST(NULLIF(SUBSTRING(@TipoTributo, 2, 20), '') AS decimal(18,4)))
+      OR (ISNULL(@TipoTributo, '') = '' AND @TotalizadorST IN ('F', 'I', 'N') AND I.[Tributo] = @TotalizadorST))) T
+GROUP BY T.[Código Item], T.[Unidade]
+ORDER BY T.[Código Item]
+GO
+CREATE PROCEDURE [SPED_Retorna_C425_Homologando]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Loja int = NULL
+AS
+-- C425 for the homologation file: the items of all the store's receipts of the period (both days
+-- whole), as SPED_Retorna_C425 sums them
+SELECT T.[Código Item], SUM(T.[Quantidade]) AS [Quantidade], T.[Unidade],
+CASE WHEN CAST(SUM(ROUND(T.[Quantidade] * T.[Valor Liquido] - ISNULL(T.[DESCONTO], 0) + ISNULL(T.[ACRESCIMO], 0), 2)) AS money) <= 0 THEN CAST(0.01 AS money)
+ELSE CAST(SUM(ROUND(T.[Quantidade] * T.[Valor Liquido] - ISNULL(T.[DESCONTO], 0) + ISNULL(T.[ACRESCIMO], 0), 2)) AS money) END AS [Valor Liquido],
+CAST(0 AS money) AS [VL_PIS], CAST(0 AS money) AS [VL_COFINS]
+FROM (SELECT I.[Código Item], I.[Quantidade], I.[Unidade], I.[Valor Liquido], I.[DESCONTO], I.[ACRESCIMO]
+    FROM [ECF Item Log] I INNER JOIN [ECF Log] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Data Movimento] = I.[Data Movimento]
+    WHERE I.[Nº Loja] = @Loja AND I.[Cancelado] = 'N' AND E.[Cancelado] = 'N' AND E.[Total Documento] > 0 AND (I.[Cupom Fiscal] = 1 OR I.[CNFM] = 1) AND I.[Data Movimento] >= @DataInicio AND I.[Data Movimento] < DATEADD(day, 1, @DataFim)
+    UNION ALL
+    SELECT I.[Código Item], I.[Quantidade], I.[Unidade], I.[Valor Liquido], I.[DESCONTO], I.[ACRESCIMO]
+    FROM [ECF Item Log Local] I INNER JOIN [ECF Log Local] E ON E.[coo] = I.[COO] AND E.[Nº Serie ECF] = I.[Nº Serie ECF] AND E.[Data Movimento] = I.[Data Movimento]
+    WHERE I.[Nº Loja] = @Loja AND I.[Cancelado] = 'N' AND E.[Cancelado] = 'N' AND E.[Total Documento] > 0 AND (I.[Cupom Fiscal] = 1 OR I.[CNFM] = 1) AND I.[Data Movimento] >= @DataInicio AND I.[Data Movimento] < DATEADD(day, 1, @DataFim)) T
+GROUP BY T.[Código Item], T.[Unidade]
+ORDER BY T.[Código Item]
+GO
+CREATE PROCEDURE [SPED_Retorna_C460]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Loja int = NULL
+AS
+-- C460: the store's fiscal receipts of the period, by COO (the caller gives the day after the
+-- last one, or the last one itself in homologation)
+SELECT T.* FROM (SELECT E.[coo] AS [COO], E.[Data Movimento], E.[Data/Hora Emissao], E.[Subtotal Documento], E.[CPF/CNPJ], E.[Cancelado],
+    E.[Desconto Subtotal], E.[Nº Serie ECF], E.[Nº ECF], E.[Nº Loja], E.[Total Documento], E.[CCF]
+    FROM [ECF Log] E
+    WHERE E.[Data Movimento] BETWEEN @DataInicio AND @DataFim AND E.[Nº Loja] = @Loja AND E.[Cupom Fiscal] = 1
+    UNION ALL
+    SELECT E.[coo] AS [COO], E.[Data Movimento], E.[Data/Hora Emissao], E.[Subtotal Documento], E.[CPF/CNPJ], E.[Cancelado],
+    E.[Desconto Subtotal], E.[Nº Serie ECF], E.[Nº ECF], E.[Nº Loja], E.[Total Documento], E.[CCF]
+    FROM [ECF Log Local] E
+    WHERE E.[Data Movimento] BETWEEN @DataInicio AND @DataFim AND E.[Nº Loja] = @Loja AND E.[Cupom Fiscal] = 1) T
+ORDER BY T.[COO]
+GO
+CREATE PROCEDURE [SPED_Retorna_C321]
+@DataMovimento datetime = NULL,
+@Loja int = NULL,
+@COOInicial int = NULL,
+@COOFinal int = NULL,
+@CST varchar(100) = NULL,
+@CFOP varchar(50) = NULL,
+@AliquotaICMS decimal(18,4) = NULL
+AS
+-- C321: the items of the day's consumer notes (model 02, sold off the printer) of one CST, CFOP
+-- and ICMS rate, in the documents' number range: quantity, value, discount, the ICMS base and
+-- tax of the taxed ones ('T'); the item log keeps no PIS/COFINS of the notes, written as zero
+SELECT T.[Código Item], SUM(T.[Quantidade]) AS [Quantidade], T.[Unidade],
+CAST(SUM(ROUND(T.[Quantidade] * T.[Valor Liquido], 2)) AS money) AS [Valor Liquido],
+CAST(SUM(ISNULL(T.[DESCONTO], 0)) AS money) AS [Valor Desc],
+CAST(SUM(CASE WHEN T.[Tributo] = 'T' THEN ROUND(T.[Quantidade] * T.[Valor Liquido] - ISNULL(T.[DESCONTO], 0), 2) ELSE 0 END) AS money) AS [VL_BC_ICMS],
+CAST(SUM(CASE WHEN T.[Tributo] = 'T' THEN ROUND((T.[Quantidade] * T.[Valor Liquido] - ISNULL(T.[DESCONTO], 0)) * T.[Aliquota] / 100, 2) ELSE 0 END) AS money) AS [VL_ICMS],
+CAST(0 AS money) AS [VL_PIS], CAST(0 AS money) AS [VL_COFINS]
+FROM (SELECT I.[Código Item], I.[Quantidade], I.[Unidade], I.[Valor Liquido], I.[DESCONTO], I.[Tributo], I.[Aliquota]
+    FROM [ECF Item Log] I
+    WHERE I.[Data Movimento] = @DataMovimento AND I.[Nº Loja] = @Loja AND I.[COO] >= @COOInicial AND I.[COO] <= @COOFinal
+    AND I.[CST] = @CST AND I.[CFOP] = @CFOP AND I.[Aliquota] = @AliquotaICMS AND I.[Cancelado] = 'N' AND I.[Cupom Fiscal] = 0
+    UNION ALL
+    SELECT I.[Código Item], I.[Quantidade], I.[Unidade], I.[Valor Liquido], I.[DESCONTO], I.[Tributo], I.[Aliquota]
+    FROM [ECF Item Log Local] I
+    WHERE I.[Data Movimento] = @DataMovimento AND I.[Nº Loja] = @Loja AND I.[COO] >= @COOInicial AND I.[COO] <= @COOFinal
+    AND I.[CST] = @CST AND I.[CFOP] = @CFOP AND I.[Aliquota] = @AliquotaICMS AND I.[Cancelado] = 'N' AND I.[Cupom Fiscal] = 0) T
+GROUP BY T.[Código Item], T.[Unidade]
+ORDER BY T.[Código Item]
+GO
