@@ -443,3 +443,72 @@ FROM (SELECT I.[Código Item], I.[Quantidade], I.[Unidade], I.[Valor Liquido], I
 GROUP BY T.[Código Item], T.[Unidade]
 ORDER BY T.[Código Item]
 GO
+CREATE PROCEDURE [DF_Retorna_C020]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Loja int = NULL
+AS
+-- Ato COTEPE ICMS 35/2005, C020: the store's NF-e (model 55) issued in the period (both days
+-- whole), from the register's log and the one not yet moved to the main tables
+SELECT T.* FROM (SELECT 1 AS [IND_OPER], 0 AS [IND_EMIT], ISNULL(CAST(N.[codigo_cliente] AS varchar(60)), '') AS [COD_PART], '55' AS [COD_MOD],
+    CASE WHEN N.[Cancelado] = 'S' THEN 2 ELSE 0 END AS [COD_SIT], ISNULL(CAST(CAST(N.[Num_Serie_NF] AS int) AS varchar(3)), '') AS [SER], N.[coo] AS [NUM_DOC],
+    ISNULL(N.[chave_nfe], '') AS [CHV_NFE], ISNULL(N.[Data/Hora Emissao], N.[DATA MOVIMENTO]) AS [DT_EMIS], N.[DATA MOVIMENTO] AS [DT_DOC],
+    ISNULL(CAST(N.[TipoNota] AS varchar(10)), '') AS [COD_NAT], 0 AS [IND_PGTO], ISNULL(N.[Total Documento], 0) AS [VL_DOC],
+    ISNULL(N.[DESCONTO SUBTOTAL], 0) AS [VL_DESC], ISNULL(N.[Acrescimo Subtotal], 0) AS [VL_ACMO], ISNULL(N.[SUBTOTAL DOCUMENTO], 0) AS [VL_MERC],
+    ISNULL(N.[Frete], 0) AS [VL_FRT], ISNULL(CAST(NULLIF(REPLACE(N.[Seguro], ',', '.'), '') AS decimal(18,4)), 0) AS [VL_SEG], 0 AS [VL_OUT_DA],
+    ISNULL(N.[BCICMS], 0) AS [VL_BC_ICMS], ISNULL(N.[ValorICMS], 0) AS [VL_ICMS], 0 AS [VL_BC_ST], 0 AS [VL_ICMS_ST], 0 AS [VL_AT], 0 AS [VL_IPI],
+    '' AS [COD_INF_OBS]
+    FROM [ECF Log] N
+    WHERE N.[nf-e] = 1 AND N.[Nº Loja] = @Loja AND N.[DATA MOVIMENTO] >= @DataInicio AND N.[DATA MOVIMENTO] < DATEADD(day, 1, @DataFim)
+    UNION ALL
+    SELECT 1 AS [IND_OPER], 0 AS [IND_EMIT], ISNULL(CAST(N.[codigo_cliente] AS varchar(60)), '') AS [COD_PART], '55' AS [COD_MOD],
+    CASE WHEN N.[Cancelado] = 'S' THEN 2 ELSE 0 END AS [COD_SIT], ISNULL(CAST(CAST(N.[Num_Serie_NF] AS int) AS varchar(3)), '') AS [SER], N.[coo] AS [NUM_DOC],
+    ISNULL(N.[chave_nfe], '') AS [CHV_NFE], ISNULL(N.[Data/Hora Emissao], N.[DATA MOVIMENTO]) AS [DT_EMIS], N.[DATA MOVIMENTO] AS [DT_DOC],
+    ISNULL(CAST(N.[TipoNota] AS varchar(10)), '') AS [COD_NAT], 0 AS [IND_PGTO], ISNULL(N.[Total Documento], 0) AS [VL_DOC],
+    ISNULL(N.[DESCONTO SUBTOTAL], 0) AS [VL_DESC], ISNULL(N.[Acrescimo Subtotal], 0) AS [VL_ACMO], ISNULL(N.[SUBTOTAL DOCUMENTO], 0) AS [VL_MERC],
+    ISNULL(N.[Frete], 0) AS [VL_FRT], ISNULL(CAST(NULLIF(REPLACE(N.[Seguro], ',', '.'), '') AS decimal(18,4)), 0) AS [VL_SEG], 0 AS [VL_OUT_DA],
+    ISNULL(N.[BCICMS], 0) AS [VL_BC_ICMS], ISNULL(N.[ValorICMS], 0) AS [VL_ICMS], 0 AS [VL_BC_ST], 0 AS [VL_ICMS_ST], 0 AS [VL_AT], 0 AS [VL_IPI],
+    '' AS [COD_INF_OBS]
+    FROM [ECF Log Local] N
+    WHERE N.[nf-e] = 1 AND N.[Nº Loja] = @Loja AND N.[DATA MOVIMENTO] >= @DataInicio AND N.[DATA MOVIMENTO] < DATEADD(day, 1, @DataFim)) T
+ORDER BY T.[DT_DOC], T.[NUM_DOC]
+GO
+CREATE PROCEDURE [DF_Retorna_C550]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Loja int = NULL
+AS
+-- C550: the store's consumer notes (model 02, the manual pad's numbers) paid in the period, one a
+-- number, series and subseries, with the store's taxed CFOP; the register keeps no buyer's
+-- document nor the notes' discounts and ICMS
+SELECT '' AS [CPF], '' AS [CNPJ], '02' AS [COD_MOD], 0 AS [COD_SIT], ISNULL(C.[Serie Nota Fiscal], '') AS [SER], ISNULL(C.[Subserie Nota Fiscal], '') AS [SUB],
+C.[ordem nota fiscal] AS [NUM_DOC], MIN(C.[data caixa]) AS [DT_DOC], (SELECT TOP 1 [CFOP Tributado] FROM [Configurações Geral]) AS [COP],
+SUM(C.[Valor Total]) AS [VL_DOC], 0 AS [VL_DESC], 0 AS [VL_ACMO], SUM(C.[Valor Total]) AS [VL_MERC], 0 AS [VL_BC_ICMS], 0 AS [VL_ICMS],
+'' AS [COD_INF_OBS]
+FROM [Caixa] C
+WHERE C.[ordem nota fiscal] > 0 AND C.[loja] = @Loja AND C.[Sangria] = 0 AND C.[Repique] = 0
+AND C.[data caixa] >= @DataInicio AND C.[data caixa] < DATEADD(day, 1, @DataFim)
+GROUP BY C.[Serie Nota Fiscal], C.[Subserie Nota Fiscal], C.[ordem nota fiscal]
+ORDER BY C.[ordem nota fiscal]
+GO
+CREATE PROCEDURE [DF_Retorna_C600]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Loja int = NULL
+AS
+-- C600: the store's fiscal printers' Z reductions of the period (model 2D): the printer, its
+-- counters, the day's last COO and gross sales, the cancelled, discounted and surcharged ICMS,
+-- the ICMS base and tax of its rate totalizers ('T'), the exempt, untaxed and substituted totals
+SELECT '' AS [CPF], '' AS [CNPJ], '2D' AS [COD_MOD], 0 AS [COD_SIT], M.[Nº ECF] AS [ECF_CX], M.[Nº Serie ECF] AS [ECF_FAB],
+M.[CRO], M.[CRZ], M.[COO] AS [NUM_DOC], M.[Data Movimento] AS [DT_DOC], (SELECT TOP 1 [CFOP Tributado] FROM [Configurações Geral]) AS [COP],
+ISNULL(CAST(NULLIF(REPLACE(M.[Venda Bruta], ',', '.'), '') AS decimal(18,4)), 0) AS [VL_DOC],
+ISNULL(M.[Totalizador de Cancelamentos em ICMS], 0) AS [VL_CANC_ICMS], ISNULL(M.[Totalizador de Descontos em ICMS], 0) AS [VL_DESC_ICMS],
+ISNULL(M.[Totalizador de Acrescimos em ICMS], 0) AS [VL_ACMO_ICMS],
+CASE WHEN M.[Tipo TP 01] = 'T' THEN ISNULL(M.[Base Calculo TP 01], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 02] = 'T' THEN ISNULL(M.[Base Calculo TP 02], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 03] = 'T' THEN ISNULL(M.[Base Calculo TP 03], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 04] = 'T' THEN ISNULL(M.[Base Calculo TP 04], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 05] = 'T' THEN ISNULL(M.[Base Calculo TP 05], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 06] = 'T' THEN ISNULL(M.[Base Calculo TP 06], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 07] = 'T' THEN ISNULL(M.[Base Calculo TP 07], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 08] = 'T' THEN ISNULL(M.[Base Calculo TP 08], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 09] = 'T' THEN ISNULL(M.[Base Calculo TP 09], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 10] = 'T' THEN ISNULL(M.[Base Calculo TP 10], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 11] = 'T' THEN ISNULL(M.[Base Calculo TP 11], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 12] = 'T' THEN ISNULL(M.[Base Calculo TP 12], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 13] = 'T' THEN ISNULL(M.[Base Calculo TP 13], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 14] = 'T' THEN ISNULL(M.[Base Calculo TP 14], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 15] = 'T' THEN ISNULL(M.[Base Calculo TP 15], 0) ELSE 0 END + CASE WHEN M.[Tipo TP 16] = 'T' THEN ISNULL(M.[Base Calculo TP 16], 0) ELSE 0 END AS [VL_BC_ICMS],
+CASE WHEN M.[Tipo TP 01] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 01], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 01], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 02] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 02], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 02], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 03] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 03], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 03], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 04] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 04], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 04], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 05] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 05], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 05], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 06] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 06], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 06], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 07] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 07], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 07], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 08] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 08], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 08], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 09] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 09], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 09], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 10] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 10], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 10], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 11] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 11], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 11], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 12] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 12], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 12], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 13] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 13], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 13], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 14] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 14], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 14], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 15] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 15], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 15], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END + CASE WHEN M.[Tipo TP 16] = 'T' THEN ROUND(ISNULL(M.[Base Calculo TP 16], 0) * ISNULL(CAST(NULLIF(REPLACE(M.[TP 16], ',', '.'), '') AS decimal(18,4)), 0) / 100, 2) ELSE 0 END AS [VL_ICMS],
+ISNULL(M.[Totalizador de Insencao de ICMS], 0) AS [VL_ISEN], ISNULL(M.[Totalizador de Nao Incidencia de ICMS], 0) AS [VL_NT],
+ISNULL(M.[Totalizador de Substituicao Tributaria de ICMS], 0) AS [VL_ST]
+FROM [Mapa Resumo] M
+WHERE M.[Nº Loja] = @Loja AND M.[Data Movimento] >= @DataInicio AND M.[Data Movimento] < DATEADD(day, 1, @DataFim)
+ORDER BY M.[Data Movimento], M.[Nº Serie ECF], M.[CRZ]
+GO
