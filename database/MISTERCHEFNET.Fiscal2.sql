@@ -42,10 +42,15 @@ END
 GO
 CREATE PROCEDURE [BNF_Gera_Proximo_Numero]
 AS
--- the pad's next number taken: a new row, and the held number freed
-INSERT INTO [Nº BNF Atual] ([Nulo], [Bloqueado]) VALUES (0, 0)
+-- the pad's next number taken (the one after the highest, the number the screen showed, whatever
+-- the identity's seed), and the held number freed
+DECLARE @Proximo bigint
+SELECT @Proximo = ISNULL(MAX([Nº BNF Atual]), 0) + 1 FROM [Nº BNF Atual]
+SET IDENTITY_INSERT [Nº BNF Atual] ON
+INSERT INTO [Nº BNF Atual] ([Nº BNF Atual], [Nulo], [Bloqueado]) VALUES (@Proximo, 0, 0)
+SET IDENTITY_INSERT [Nº BNF Atual] OFF
 UPDATE [Nº BNF Atual] SET [Bloqueado] = 0, [Nº Caixa] = NULL
-SELECT MAX([Nº BNF Atual]) AS [Nº BNF Atual] FROM [Nº BNF Atual]
+SELECT @Proximo AS [Nº BNF Atual]
 GO
 CREATE PROCEDURE [BNF_AtualizaUltimoUtilizado]
 @NumeroBNF bigint = NULL
