@@ -4,8 +4,8 @@ Imports Xunit
 
 ''' <summary>
 ''' The fiscal jobs that rest on the procedures of database/MISTERCHEFNET.Fiscal2.sql: the manual
-''' invoice pad's numbers (the note identification screen) and a note type's CFOP link removed on
-''' its screen, behind the licence check, on rows the test seeds.
+''' invoice pad's numbers (the note identification screen), a note type's CFOP link removed on its
+''' screen and the Ato COTEPE ICMS 35/2005 file of a month (report 88), behind the licence check, on rows the test seeds.
 ''' </summary>
 Public Class Fiscal2Tests
     Implements IDisposable
@@ -26,6 +26,9 @@ Public Class Fiscal2Tests
         Ambiente.Consulta("DELETE FROM [Nº BNF Atual]")
         Ambiente.Consulta("DELETE FROM [TIPONF_CFOP] WHERE [CodigoTipoNota] = 99126")
         Ambiente.Consulta("DELETE FROM [TipoNota] WHERE [Codigo] = 99126")
+        Ambiente.Consulta("DELETE FROM [Mapa Resumo] WHERE [Nº Serie ECF] = 'TESTEI26GECF'")
+        Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [Nº Serie ECF] = 'TESTEI26GECF'")
+        Ambiente.Consulta("DELETE FROM [Caixa] WHERE [ordem nota fiscal] = 99126")
     End Sub
 
     ' the pad's number: the screen shows the one after the last used and holds it for this register
@@ -74,5 +77,33 @@ Public Class Fiscal2Tests
         Assert.True(excluiu, String.Join(" / ", mensagens))
         Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [TIPONF_CFOP] WHERE [CodigoTipoNota] = 99126").Rows.Count)
         Assert.Equal(outros, Ambiente.Consulta("SELECT * FROM [TIPONF_CFOP] WHERE ISNULL([CodigoTipoNota], 0) <> 99126").Rows.Count)
+    End Sub
+
+    ' report 88, the Ato COTEPE ICMS 35/2005 file of a seeded month: the NF-e (C020), the manual
+    ' pad's consumer note (C550) and the printer's Z reduction with its ICMS (C600), each on its line
+    <Fact>
+    Public Sub AtoCotepeArquivoDoMes()
+        Ambiente.Consulta("INSERT INTO [Mapa Resumo] ([Nº Serie ECF], [Nº ECF], [Data Movimento], [Nº Loja], [CRZ], [CRO], [COO], [Venda Bruta], [TP 01], [Tipo TP 01], [Base Calculo TP 01]) " &
+                          "VALUES ('TESTEI26GECF', 3, '2020-03-10', 1, 120, 2, 5000, '150,00', '18,00', 'T', 100)")
+        Ambiente.Consulta("INSERT INTO [ECF Log] ([Nº Serie ECF], [Nº Loja], [coo], [DATA MOVIMENTO], [Data/Hora Emissao], [Cancelado], [SUBTOTAL DOCUMENTO], [Total Documento], [nf-e], [chave_nfe], [Num_Serie_NF], [TipoNota]) " &
+                          "VALUES ('TESTEI26GECF', 1, 99126, '2020-03-11', '2020-03-11 10:00', 'N', 30, 30, 1, '35200399126', 1, 1)")
+        Ambiente.Consulta("INSERT INTO [Caixa] ([loja], [data caixa], [ordem nota fiscal], [Serie Nota Fiscal], [Subserie Nota Fiscal], [Valor Total], [Sangria], [Repique], [Data Operação]) " &
+                          "VALUES (1, '2020-03-12', 99126, 'D', '1', 12.5, 0, 0, '2020-03-12 13:00')")
+        Dim texto As String = ""
+        Dim mensagens = Tela.Abre(Of FRM_Ato_COTEPE_ICMS_35_2005)(
+            Sub()
+                Dim relatorio As New FRM_Ato_COTEPE_ICMS_35_2005
+                relatorio.ShowDialog()
+            End Sub,
+            Sub(t)
+                CType(Tela.Membro(t, "txtDataInicio"), DevExpress.XtraEditors.DateEdit).EditValue = New Date(2020, 3, 1)
+                CType(Tela.Membro(t, "txtDataFim"), DevExpress.XtraEditors.DateEdit).EditValue = New Date(2020, 3, 31)
+                CType(Tela.Membro(t, "btFiltrar"), Stimulsoft.Controls.StiButton).PerformClick()
+                texto = CType(Tela.Membro(t, "txtAtoCotepe"), Control).Text
+            End Sub)
+        Dim linhas = texto.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.True(linhas.Any(Function(l) l.StartsWith("|C020|") AndAlso l.Contains("|55|") AndAlso l.Contains("|99126|") AndAlso l.Contains("35200399126")), String.Join(" / ", mensagens) & vbLf & texto)
+        Assert.Contains(linhas, Function(l) l.StartsWith("|C550|") AndAlso l.Contains("|02|") AndAlso l.Contains("|D|") AndAlso l.Contains("|99126|") AndAlso l.Contains("|12,50|"))
+        Assert.Contains(linhas, Function(l) l.StartsWith("|C600|") AndAlso l.Contains("|2D|") AndAlso l.Contains("|TESTEI26GECF|") AndAlso l.Contains("|150,00|") AndAlso l.Contains("|100,00|18,00|"))
     End Sub
 End Class
