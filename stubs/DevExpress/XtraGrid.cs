@@ -1028,6 +1028,25 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridOptionsHint OptionsHint { get; } = new GridOptionsHint();
         public GridOptionsLayout OptionsLayout { get; } = new GridOptionsLayout();
         public GridOptionsMenu OptionsMenu { get; } = new GridOptionsMenu();
+        // the layout the user arranged (each column's place, width, visibility, grouping and sort), kept in an XML file
+        public void SaveLayoutToXml(string xmlFile) =>
+            new System.Xml.Linq.XElement("Layout", Columns.Select(c => new System.Xml.Linq.XElement("Column",
+                new System.Xml.Linq.XAttribute("FieldName", c.FieldName ?? ""), new System.Xml.Linq.XAttribute("Visible", c.Visible),
+                new System.Xml.Linq.XAttribute("VisibleIndex", c.VisibleIndex), new System.Xml.Linq.XAttribute("Width", c.Width),
+                new System.Xml.Linq.XAttribute("GroupIndex", c.GroupIndex), new System.Xml.Linq.XAttribute("SortOrder", c.SortOrder)))).Save(xmlFile);
+        public void RestoreLayoutFromXml(string xmlFile)
+        {
+            foreach (var e in System.Xml.Linq.XElement.Load(xmlFile).Elements("Column"))
+            {
+                var c = Columns.ColumnByFieldName((string)e.Attribute("FieldName"));
+                if (c == null) continue;
+                c.Width = (int)e.Attribute("Width");
+                c.GroupIndex = (int)e.Attribute("GroupIndex");
+                c.SortOrder = (ColumnSortOrder)Enum.Parse(typeof(ColumnSortOrder), (string)e.Attribute("SortOrder"));
+                c.Visible = (bool)e.Attribute("Visible");
+                if (c.Visible) c.VisibleIndex = (int)e.Attribute("VisibleIndex");
+            }
+        }
         public GridOptionsNavigation OptionsNavigation { get; } = new GridOptionsNavigation();
         public GridOptionsPrint OptionsPrint { get; } = new GridOptionsPrint();
         public GridOptionsSelection OptionsSelection { get; } = new GridOptionsSelection();

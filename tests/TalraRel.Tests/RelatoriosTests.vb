@@ -1048,4 +1048,17 @@ Public Class RelatoriosTests
         Assert.DoesNotContain(Process.GetProcesses(), Function(p) LinhaDeComando(p.Id).Contains("GeradorDeRelatorios.exe"))
     End Sub
 
+    ' J-054-135 report 24, Listagem de Produtos: the first time it opens the screen keeps its default
+    ' layout (the columns it shows, in their places) in its layout file, without an error
+    <Fact>
+    Public Sub Relatorio24GuardaOLeiautePadrao()
+        Dim arquivo = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Relatorios/Leiaute/Padrão/RelatórioCardapio.xml")
+        IO.File.Delete(arquivo)
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioCardapio)("24", Sub(t) Application.DoEvents())
+        Assert.Empty(mensagens)
+        Dim tributo = Xml.Linq.XElement.Load(arquivo).Elements("Column").Single(Function(c) CStr(c.Attribute("FieldName")) = "Tributo")
+        Assert.Equal("true", CStr(tributo.Attribute("Visible")))
+        Assert.Equal("4", CStr(tributo.Attribute("VisibleIndex")))
+    End Sub
+
 End Class
