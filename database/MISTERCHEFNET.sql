@@ -436,7 +436,9 @@ CREATE TABLE [Caixa] (
 [Telefone] varchar(20) NULL,
 [Nome Cheque] varchar(100) NULL,
 [RG] varchar(20) NULL,
-[GuidNfe] varchar(50) NULL
+[GuidNfe] varchar(50) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] varchar(100) NULL
 )
 GO
 CREATE TABLE [Caixa Local] (

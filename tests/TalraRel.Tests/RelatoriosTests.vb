@@ -1061,4 +1061,24 @@ Public Class RelatoriosTests
         Assert.Equal("4", CStr(tributo.Attribute("VisibleIndex")))
     End Sub
 
+    ' J-054-136 report 27, Listagem de Cortesias: the courtesies of the period with the customer who
+    ' had them; not the other payments
+    <Fact>
+    Public Sub Relatorio27Cortesias()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [Telefone]) VALUES (993227, 'TESTE I32 CONVIDADO', 1, '5555-2727')")
+        For Each pagamento In {"93227, 'CORTESIA', 25", "93228, 'DINHEIRO', 40"}
+            Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Tipo Pagamento], [Valor Total], [Código Cliente], [Loja Cliente], [Sangria], [Repique]) VALUES (1, '" & Dia & "', 93, " & pagamento & ", 993227, '1', 0, 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioCortesiasAssinadas)("27",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Nome Cliente")) = "TESTE I32 CONVIDADO").ToList()
+                Assert.Single(linhas)
+                Assert.Equal(25D, CDec(vista.GetRowCellValue(linhas(0), "Valor Total")))
+                Assert.Equal("5555-2727", CStr(vista.GetRowCellValue(linhas(0), "Telefone")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
 End Class
