@@ -5,7 +5,7 @@ Imports Xunit
 ''' <summary>
 ''' The registers of the Cadastros ▸ Lojas menu, the note types' configuration, the cash book's
 ''' payment methods, the manual Z reductions and the product registers not in ProdutosTests
-''' (J-054-15, 20, 22..24, 29..32, 35, 42..45),
+''' and their export (J-054-15, 20, 22..24, 29..32, 35, 42..45, 149),
 ''' each opened as its menu item (or the screen that starts it) opens it, behind the licence check,
 ''' on rows the test seeds.
 ''' </summary>
@@ -462,6 +462,25 @@ Public Class Cadastros2Tests
                                      acao(tela)
                                  End Sub
         relogio.Start()
+    End Sub
+
+    ' J-054-149 Manutenção ▸ Exportação ▸ Cadastro de Clientes: the store is ticked and its customer
+    ' file is started from the empty Access template; the template cannot be opened here, which ends
+    ' the export as its code handles it
+    <Fact>
+    Public Sub ExportacaoClientesComecaPeloModelo()
+        Dim modelo = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Retaguarda/Dados/Cadastros/EnvioClientes.mdb")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(modelo))
+        IO.File.WriteAllBytes(modelo, Enumerable.Range(0, 2048).Select(Function(i) CByte(i Mod 251)).ToArray())
+        Dim mensagens = Tela.Abre(Of FRM_Exporta_Cadastro_Clientes)(
+            Sub() FuncoesDados.TelaExportaCliente(),
+            Sub(t)
+                Tela.Clica(t, "btnMenuExportar")
+                Tela.Clica(t, "btnFim")
+            End Sub)
+        IO.File.Delete(modelo)
+        Assert.Equal(1, mensagens.Count)
+        Assert.EndsWith("OleDb is not implemented.", mensagens(0))
     End Sub
 
 End Class
