@@ -21,6 +21,9 @@
 static const char *map_path(const char *path, char *buf)
 {
     if (!path || !strchr(path, '\\')) return path;
+    /* a share of a computer (\\PC\share\...) is the folder PC/share/... of the working folder,
+       as Mono takes such a path */
+    if (path[0] == '\\' && path[1] == '\\') path += 2;
     size_t n = strlen(path);
     if (n >= 4096) return path;
     for (size_t i = 0; i <= n; i++) buf[i] = path[i] == '\\' ? '/' : path[i];

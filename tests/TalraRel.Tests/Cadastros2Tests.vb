@@ -1,11 +1,12 @@
 Imports System.Reflection
+Imports System.Threading.Tasks
 Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
 ''' The registers of the Cadastros ▸ Lojas menu, the note types' configuration, the cash book's
 ''' payment methods, the manual Z reductions and the product registers not in ProdutosTests
-''' and their export (J-054-15, 20, 22..24, 29..32, 35, 42..45, 149),
+''' and their export and import (J-054-15, 20, 22..24, 29..32, 35, 42..45, 149, 150),
 ''' each opened as its menu item (or the screen that starts it) opens it, behind the licence check,
 ''' on rows the test seeds.
 ''' </summary>
@@ -462,6 +463,63 @@ Public Class Cadastros2Tests
                                      acao(tela)
                                  End Sub
         relogio.Start()
+    End Sub
+
+    ''' <summary>Runs a job that shows no screen of its own to drive, answering its boxes with their default button; returns their texts.</summary>
+    Private Shared Function Respondendo(ByVal acao As Action) As List(Of String)
+        Dim mensagens As New List(Of String)
+        Dim caixas As New Timer With {.Interval = 150}
+        AddHandler caixas.Tick, Sub()
+                                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                        mensagens.Add(CStr(Tela.Membro(f, "msgbox_text")))
+                                        Dim botoes = CType(Tela.Membro(f, "buttons"), Button())
+                                        Dim padrao = CInt(Tela.Membro(f, "msgbox_default")) \ 256
+                                        If botoes IsNot Nothing AndAlso padrao < botoes.Length AndAlso botoes(padrao) IsNot Nothing Then botoes(padrao).PerformClick() Else f.Close()
+                                    Next
+                                End Sub
+        caixas.Start()
+        Try
+            acao()
+        Finally
+            caixas.Dispose()
+        End Try
+        Return mensagens
+    End Function
+
+    ' J-054-150 Manutenção ▸ Importação ▸ Cadastro de Clientes: the store's customer file (a zip the
+    ' head office left in the licence's folder on its FTP server) is fetched, taken off the server and
+    ' unzipped; the Access file in it cannot be read here, which the job reports as its code does
+    <Fact>
+    Public Sub ImportacaoClientesBaixaDoFtp()
+        Dim raiz = IO.Path.Combine(Ambiente.Pasta, "ftp27")
+        ' the head office's server keeps the stores' folders under database/
+        Dim pastaLoja = IO.Path.Combine(raiz, "database/TESTEI27/1/Clientes")
+        IO.Directory.CreateDirectory(pastaLoja)
+        Dim origem = IO.Path.Combine(raiz, "origem")
+        IO.Directory.CreateDirectory(origem)
+        IO.File.WriteAllBytes(IO.Path.Combine(origem, "LJ00000001Clientes.mdb"), Enumerable.Range(0, 4096).Select(Function(i) CByte(i Mod 251)).ToArray())
+        Assert.True(ClassesMisterChefNet.ZipHelper.ZipaArquivo(pastaLoja & "/", "LJ00000001Clientes.zip", origem & "/", "LJ00000001Clientes.mdb", CStr(FuncoesDados.ConfigSenhaZip)))
+        ' the received files go to this computer's share of registrations (\\<PC>\CadastrosMs), a folder of the working folder here
+        Dim recebidos = IO.Path.Combine(Ambiente.Pasta, Environment.MachineName & "/CadastrosMs/Clientes/Recebidos/LJ00000001Clientes.mdb")
+        If IO.File.Exists(recebidos) Then IO.File.Delete(recebidos)
+        ' the head office's FTP server as the store's settings name it: this machine
+        IO.File.AppendAllLines(IO.Path.Combine(Ambiente.Pasta, "C:/Ms/dravedex/dravedex.ini"), {"[FTP]", "Site=127.0.0.1", "Usuario=loja", "Senha=loja"})
+        Dim diretorio = Licenca_DiretorioSite
+        Licenca_DiretorioSite = "TESTEI27"
+        ' started and stopped off this thread, whose WinForms context the server's tasks would wait on
+        Dim ftp = Task.Run(Function() Global.Ftp.Servidor.Iniciar(raiz, 21, "loja", "loja")).Result
+        Dim mensagens As List(Of String)
+        Try
+            mensagens = Respondendo(Sub() FuncoesDados.TelaImportaCliente(False))
+        Finally
+            Task.Run(Sub() ftp.StopAsync(Threading.CancellationToken.None).Wait()).Wait()
+            Licenca_DiretorioSite = diretorio
+        End Try
+        Assert.False(IO.File.Exists(IO.Path.Combine(pastaLoja, "LJ00000001Clientes.zip")), String.Join(" / ", mensagens))
+        Assert.True(IO.File.Exists(recebidos), String.Join(" / ", mensagens))
+        Assert.Equal(4096L, New IO.FileInfo(recebidos).Length)
+        Assert.Contains("OleDb is not implemented", mensagens(0))
+        Assert.Equal("Erro ao importar clientes!", mensagens.Last())
     End Sub
 
     ' J-054-149 Manutenção ▸ Exportação ▸ Cadastro de Clientes: the store is ticked and its customer
