@@ -87,3 +87,85 @@ UPDATE [Clientes] SET [Nome Cliente] = @Nome_Cliente, [Data Atualização] = @Da
 [CpfNoCupomFiscalFidelidade] = @CpfNoCupomFiscal
 WHERE [Código Cliente] = @Codigo AND [Loja] = @Loja
 GO
+CREATE PROCEDURE [Fechamentos_Recebidos_Insert]
+@Fechamento int = NULL,
+@Loja int = NULL,
+@Periodo varchar(100) = NULL,
+@Caixa int = NULL,
+@Tabela varchar(100) = NULL,
+@DataCaixa datetime = NULL
+AS
+-- a register's closing file received into a table (LJ<store>CX<register>DT<day>No<closing>Per<period>),
+-- in Fechamentos_Recebidos_Select's order; [Nº Fechamento 2] is the number the next closing follows
+INSERT INTO [Fechamentos Recebidos] ([Nº Caixa], [Nº Fechamento], [Loja], [Data Caixa], [Nº Fechamento 2], [Período], [Tabela])
+VALUES (@Caixa, @Fechamento, @Loja, @DataCaixa, @Fechamento, @Periodo, @Tabela)
+GO
+CREATE PROCEDURE [Fechamentos_Recebidos_Update]
+@Loja int = NULL,
+@Caixa int = NULL,
+@Fechamento int = NULL
+AS
+-- the register set to receive the closing after @Fechamento next (Ferramentas' adjustment): the
+-- highest closing taken for it becomes @Fechamento
+DECLARE @Maximo int
+SELECT @Maximo = MAX([Nº Fechamento 2]) FROM [Fechamentos Recebidos] WHERE [Loja] = @Loja AND [Nº Caixa] = @Caixa
+IF @Maximo IS NULL
+INSERT INTO [Fechamentos Recebidos] ([Nº Caixa], [Nº Fechamento], [Loja], [Nº Fechamento 2]) VALUES (@Caixa, @Fechamento, @Loja, @Fechamento)
+ELSE
+UPDATE [Fechamentos Recebidos] SET [Nº Fechamento 2] = @Fechamento WHERE [Loja] = @Loja AND [Nº Caixa] = @Caixa AND ([Nº Fechamento 2] > @Fechamento OR [Nº Fechamento 2] = @Maximo)
+GO
+CREATE PROCEDURE [Imprime_Resumo_Movimento]
+AS
+-- the open accounts of the tables and cards (not the counter's nor the deliveries'), each with
+-- its state and total, for the movement summary slip
+SELECT [MESA] AS [Mesa], MAX([Situação]) AS [Situação], SUM([Quantidade] * [Preço]) AS [Total Mesa]
+FROM [Movimentação]
+WHERE [MESA] IS NOT NULL AND ISNULL([ItemCancelado], 0) = 0 AND [Nº Cupom Entrega] IS NULL AND [Nº Cupom Balcão] IS NULL
+AND ISNULL([Formulario], '') NOT IN ('Balcão', 'Balcao', 'Entrega')
+GROUP BY [MESA]
+ORDER BY [MESA]
+GO
+CREATE PROCEDURE [Mapa_Entrega_Pedidos]
+@Loja int = NULL,
+@Codigo_Cliente int = 0
+AS
+-- the delivery orders still open in [Movimentação], one row per order with its customer, for
+-- one customer when @Codigo_Cliente is not 0 (the delivery map's list)
+SELECT M.[Nº Cupom Entrega], MAX(ISNULL(C.[Telefone], M.[telefone])) AS [Telefone], MAX(ISNULL(C.[Nome Cliente], M.[Nome Cliente])) AS [Nome Cliente],
+MAX(C.[Endereço]) AS [Endereço], MIN(ISNULL(M.[Data Entrega], M.[Data/Hora])) AS [Data Entrega],
+DATEDIFF(minute, MIN(ISNULL(M.[Data Entrega], M.[Data/Hora])), GETDATE()) AS [Minutos], MAX(M.[Horário Saída]) AS [Horário Saída],
+MAX(M.[Horario Previsto]) AS [Previsao], MAX(M.[Nome Funcionário]) AS [Nome Funcionário], MAX(M.[Código Cliente]) AS [Código Cliente],
+MAX(CAST(ISNULL(M.[Retirada Balcão], 0) AS int)) AS [Retirada Balcão]
+FROM [Movimentação] M LEFT JOIN [Clientes] C ON C.[Código Cliente] = M.[Código Cliente] AND C.[Loja] = @Loja
+WHERE M.[Nº Cupom Entrega] IS NOT NULL AND ISNULL(M.[Encerrado], 0) = 0 AND ISNULL(M.[loja], @Loja) = @Loja
+AND (ISNULL(@Codigo_Cliente, 0) = 0 OR M.[Código Cliente] = @Codigo_Cliente)
+GROUP BY M.[Nº Cupom Entrega]
+ORDER BY M.[Nº Cupom Entrega]
+GO
+CREATE PROCEDURE [Mapa_Entrega_Produtos]
+@Pedido int = NULL
+AS
+-- the items of one open delivery order (the delivery map's product list)
+SELECT [Código Produto], [Nome Produto], [Quantidade], ([Quantidade] * [Preço]) AS [Valor Total], [Observação], [Contador Inteiros]
+FROM [Movimentação] WHERE [Nº Cupom Entrega] = @Pedido AND ISNULL([Encerrado], 0) = 0 AND ISNULL([ItemCancelado], 0) = 0
+ORDER BY [Contador Inteiros]
+GO
+CREATE PROCEDURE [Seleciona_Infos_Local_Impressao_Recebidos]
+@Cupom int = NULL,
+@Caixa int = NULL
+AS
+-- the production points that received the items of a coupon of this register (one slip each
+-- when the coupon is cancelled)
+SELECT DISTINCT [Local Impressão] FROM [Produto Local]
+WHERE [Nº Cupom] = @Cupom AND [Nº Caixa] = @Caixa AND ISNULL([Local Impressão], '') <> ''
+GO
+CREATE PROCEDURE [Seleciona_Infos_Produtos_Recebidos]
+@Cupom int = NULL,
+@Caixa int = NULL,
+@Local_Impressao varchar(100) = NULL
+AS
+-- the items of a coupon of this register that one production point received
+SELECT [Quantidade], [Nome Produto], [Código Produto], [Observação] FROM [Produto Local]
+WHERE [Nº Cupom] = @Cupom AND [Nº Caixa] = @Caixa AND [Local Impressão] = @Local_Impressao
+ORDER BY [Contador Inteiros]
+GO
