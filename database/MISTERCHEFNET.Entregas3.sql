@@ -169,3 +169,130 @@ SELECT [Quantidade], [Nome Produto], [Código Produto], [Observação] FROM [Pro
 WHERE [Nº Cupom] = @Cupom AND [Nº Caixa] = @Caixa AND [Local Impressão] = @Local_Impressao
 ORDER BY [Contador Inteiros]
 GO
+CREATE PROCEDURE [Visualiza_Recebimento]
+@Data datetime = NULL,
+@Loja int = NULL
+AS
+-- the day's receipts of a store by kind (the safe's movement report recalculates them from the
+-- register's records), with the day's customers and items sold
+SELECT
+SUM(CASE WHEN C.[Tipo Pagamento] LIKE 'CHEQUE%' THEN C.[Valor Líquido] ELSE 0 END) AS [Cheque],
+SUM(CASE WHEN C.[Tipo Pagamento] LIKE 'CART%' THEN C.[Valor Líquido] ELSE 0 END) AS [Cartão],
+SUM(CASE WHEN C.[Tipo Pagamento] LIKE 'TICKET%' THEN C.[Valor Líquido] ELSE 0 END) AS [Ticket],
+SUM(CASE WHEN C.[Tipo Pagamento] LIKE 'CONTRA%' THEN C.[Valor Líquido] ELSE 0 END) AS [Contra-Vale],
+SUM(CASE WHEN C.[Tipo Pagamento] LIKE 'ASSINADA%' OR C.[Tipo Pagamento] LIKE 'PENDURA%' THEN C.[Valor Líquido] ELSE 0 END) AS [Assinada],
+SUM(CASE WHEN C.[Tipo Pagamento] LIKE 'CORTESIA%' THEN C.[Valor Líquido] ELSE 0 END) AS [Cortesia],
+SUM(CASE WHEN C.[Tipo Pagamento] LIKE 'DINHEIRO%' THEN C.[Valor Líquido] ELSE 0 END) AS [Dinheiro],
+SUM(ISNULL(C.[Número Pessoas], 0)) AS [Clientes],
+(SELECT SUM(P.[Quantidade]) FROM [Produto] P WHERE P.[Loja] = @Loja AND CONVERT(date, P.[Data Caixa]) = CONVERT(date, @Data)) AS [Produtos]
+FROM [Caixa] C
+WHERE C.[loja] = @Loja AND CONVERT(date, C.[data caixa]) = CONVERT(date, @Data) AND ISNULL(C.[Sangria], 0) = 0
+GO
+CREATE PROCEDURE [Visualiza_Ultimo_Recebimento]
+@Somente_Fiscal bit = 1,
+@COO int = NULL
+AS
+-- the last coupon this register received ([Caixa Local]), with its fiscal document and TEF state,
+-- for cancelling or viewing it: with @Somente_Fiscal 1 the last one printed on the fiscal
+-- printer (having a COO), with @COO the one of that COO (the printer's last)
+SELECT TOP 1 L.[Nº Cupom], L.[Último Apagado], L.[coo] AS [COO],
+CASE WHEN ISNULL(E.[cupom fiscal], 0) = 0 THEN E.[num_cupom] END AS [BNF],
+L.[Setor], ISNULL(G.[Vinculado], 0) AS [Vinculado], ISNULL(G.[TEF], 0) AS [TEF], L.[Data Operação],
+E.[GuidVenda], ISNULL(E.[NFCe], 0) AS [NFCe], E.[GuidNFe] AS [GuidNfe], ISNULL(E.[SAT], 0) AS [SAT], E.[chaveCFe] AS [ChaveCFe],
+CASE WHEN EXISTS (SELECT 1 FROM [Divide Cupom] D WHERE D.[GuidVenda] = E.[GuidVenda]) THEN 1 ELSE 0 END AS [Cupom Dividido],
+L.[Mesa]
+FROM [Caixa Local] L
+LEFT JOIN [ECF Log Local] E ON E.[Nº Cupom] = L.[Nº Cupom]
+LEFT JOIN (SELECT [Nº Cupom], MAX(CAST(ISNULL([Vinculado], 0) AS int)) AS [Vinculado], MAX(CAST(ISNULL([TEF], 0) AS int)) AS [TEF] FROM [G-ECF Comandos] GROUP BY [Nº Cupom]) G ON G.[Nº Cupom] = L.[Nº Cupom]
+WHERE L.[Nº Cupom] IS NOT NULL AND ISNULL(L.[sangria], 0) = 0
+AND (@Somente_Fiscal = 0 OR L.[coo] IS NOT NULL)
+AND (@COO IS NULL OR L.[coo] = @COO)
+ORDER BY L.[Data Operação] DESC, L.[Nº Cupom] DESC
+GO
+-- the loyalty points a register could not send to the loyalty web service, kept to be sent again
+CREATE TABLE [FidelidadeWebFilaReenvio] (
+[Contador] int IDENTITY(1,1) NOT NULL,
+[LojaId] int NULL,
+[Identificacao] varchar(100) NULL,
+[Documento] varchar(100) NULL,
+[GuidVenda] varchar(50) NULL,
+[DataVenda] datetime NULL,
+[DataLancamento] datetime NULL,
+[Motivo] varchar(255) NULL,
+[TipoLancamento] int NULL,
+[Pontos] int NULL,
+CONSTRAINT [PK_FidelidadeWebFilaReenvio] PRIMARY KEY ([Contador])
+)
+GO
+CREATE PROCEDURE [FidelidadeWebFilaReenvioInsert]
+@LojaId int = NULL,
+@Identificacao varchar(100) = NULL,
+@Documento varchar(100) = NULL,
+@GuidVenda varchar(50) = NULL,
+@DataVenda datetime = NULL,
+@DataLancamento datetime = NULL,
+@Motivo varchar(255) = NULL,
+@TipoLancamento int = NULL,
+@Pontos int = NULL
+AS
+-- a sale's points queued to be sent again (FidelidadeWeb.GravarFilaReenvio, by name)
+INSERT INTO [FidelidadeWebFilaReenvio] ([LojaId], [Identificacao], [Documento], [GuidVenda], [DataVenda], [DataLancamento], [Motivo], [TipoLancamento], [Pontos])
+VALUES (@LojaId, @Identificacao, @Documento, @GuidVenda, @DataVenda, @DataLancamento, @Motivo, @TipoLancamento, @Pontos)
+GO
+CREATE PROCEDURE [VisualizaPendenciaPontoCaixas]
+@LojaId int = NULL
+AS
+-- the loyalty points of the store (its loyalty web id) this register still has to send, and since
+-- when; no row when none is waiting
+SELECT COUNT(*) AS [QuantidadePendente], MIN([DataLancamento]) AS [DataProblema]
+FROM [FidelidadeWebFilaReenvio] WHERE [LojaId] = @LojaId
+HAVING COUNT(*) > 0
+GO
+CREATE PROCEDURE [Digitot_Exporta_Arquivo]
+@Loja int = NULL,
+@Inicio datetime = NULL,
+@Fim datetime = NULL
+AS
+-- the Digitot flow meters' day files: each day's sales of the store's products linked to a meter,
+-- one row per meter, product and day, in day order; the quantity and value sold, and the
+-- quantity the value makes at the menu price and the value the quantity makes at it
+SELECT P.[Data Caixa], E.[Medidor Fluxo Digitot], P.[Código Produto], MAX(E.[Nome Produto]) AS [Nome Produto],
+SUM(P.[Quantidade]) AS [Quantidade], SUM(P.[Quantidade] * P.[Preço]) AS [Valor],
+CASE WHEN MAX(E.[Preço Venda]) > 0 THEN SUM(P.[Quantidade] * P.[Preço]) / MAX(E.[Preço Venda]) END AS [Quantidade Por Preco],
+SUM(P.[Quantidade]) * MAX(E.[Preço Venda]) AS [Valor Por Preco]
+FROM [Produto] P INNER JOIN [Estoque] E ON E.[Código Produto] = P.[Código Produto] AND E.[Loja] = P.[Loja]
+WHERE P.[Loja] = @Loja AND E.[Integracao Digitot] = 1 AND P.[Data Caixa] >= @Inicio AND P.[Data Caixa] <= @Fim
+GROUP BY P.[Data Caixa], E.[Medidor Fluxo Digitot], P.[Código Produto]
+ORDER BY P.[Data Caixa], E.[Medidor Fluxo Digitot], P.[Código Produto]
+GO
+CREATE PROCEDURE [Pagamento_Seleciona_Produtos]
+@Mesa int = NULL,
+@Loja int = NULL,
+@Balcao bit = 0
+AS
+-- the items of an account being paid (with @Balcao 1 only those of the counter's coupons), with
+-- the product's tax data of the store, for the receipt and the spreading of discounts and
+-- surcharges; the columns the spreading fills start at 0
+SELECT M.[Código Produto], M.[Nome Produto], M.[Operador], M.[Quantidade], ISNULL(M.[Unidade], E.[Unidade]) AS [Unidade],
+E.[Grupo], E.[Subgrupo] AS [SubGrupo], M.[Preço], M.[Preço] AS [PRECO_ITEM], E.[Fornecedor], M.[Composição], M.[Observação],
+M.[Garçom], M.[Contador Inteiros], M.[Local Impressão], M.[Cobrar Serviço], M.[Hora], M.[Terminal], M.[Código Cliente],
+M.[Promotor], M.[Créditos], ISNULL(M.[Imposto], E.[Imposto]) AS [Imposto], ISNULL(M.[Tributo], E.[Tributo]) AS [Tributo],
+M.[1/3], M.[Código Adicional], M.[Impresso], M.[Loja Cliente], M.[Pontos], M.[Data/Hora], M.[Baixa de Estoque],
+M.[Baixa de Estoque] AS [BAIXOU_ESTOQUE], M.[COO], M.[Serie Fiscal], M.[ECF] AS [Nº do ECF], M.[Nº NFD], 0 AS [Vários Cartões],
+ISNULL(M.[AcrescimoFracionado], 0) AS [AcrescimoFracionado], CAST(M.[guidVenda] AS uniqueidentifier) AS [GuidVenda],
+E.[Preço Compra], E.[Dividido por], E.[Pesável], E.[Produto Composto], E.[Não exibir no cardápio] AS [Não Exibir no Cardápio],
+E.[CFOP_Venda] AS [CFOP_venda], E.[CFOP_Venda] AS [CFOP], E.[CST], E.[CSOSN], E.[CST_CSOSN_Venda], E.[CST_PIS], E.[CST_COFINS],
+E.[PIS], E.[PIS_Tipo_Calculo], E.[PIS_valor], E.[COFINS], E.[COFINS_TIPO_CALCULO], E.[COFINS_VALOR],
+ISNULL(E.[PER_REDUCAO_BC_ICMS], 0) AS [PER_REDUCAO_BC_ICMS], E.[TIPO_ITEM],
+CAST(CASE WHEN ISNULL(E.[Promo Preço], 0) > 0 THEN 1 ELSE 0 END AS bit) AS [Promocao], ISNULL(E.[Promo Habilitado], 0) AS [PromocaoHabilitada],
+E.[Promo Preço] AS [Preco_Promo], ISNULL(E.[Promo Percentual], 0) AS [PromoPercentual], E.[Promo Data Inicio] AS [PromoDataInicio],
+E.[Promo Data Fim] AS [PromoDataFim], E.[Promo Hora Inicio] AS [PromoHoraInicio], E.[Promo Hora Fim] AS [PromoHoraFim],
+ISNULL(M.[Valor Desconto], 0) AS [Desconto], CAST(0 AS decimal(18,4)) AS [Acrescimo], CAST(0 AS decimal(18,4)) AS [DescontoCalculoRateio],
+M.[Preço] AS [ValorUnitario], M.[Quantidade] * M.[Preço] AS [ValorLiquido],
+CAST(0 AS decimal(18,4)) AS [BaseCalculoICMS], CAST(0 AS decimal(18,4)) AS [ValorICMS], CAST(0 AS decimal(18,4)) AS [BaseCalculoPIS],
+CAST(0 AS decimal(18,4)) AS [ValorPIS], CAST(0 AS decimal(18,4)) AS [BaseCalculoCOFINS], CAST(0 AS decimal(18,4)) AS [ValorCOFINS],
+ROW_NUMBER() OVER (ORDER BY M.[Contador Unico]) AS [numeroItem]
+FROM [Movimentação] M LEFT JOIN [Estoque] E ON E.[Código Produto] = M.[Código Produto] AND E.[Loja] = @Loja
+WHERE M.[MESA] = @Mesa AND ISNULL(M.[ItemCancelado], 0) = 0 AND (ISNULL(@Balcao, 0) = 0 OR M.[Nº Cupom Balcão] IS NOT NULL)
+ORDER BY M.[Contador Unico]
+GO
