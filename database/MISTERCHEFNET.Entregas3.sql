@@ -20,28 +20,32 @@ GO
 CREATE PROCEDURE [CONTAS_ANTIGAS_ABERTAS]
 @DataMovimento datetime = NULL
 AS
--- the accounts still open in [Movimentação] from before the business day (066 settles each one
--- through the screen it was opened on: Mesa, Cartão, Balcão or Entrega), one row per account
-SELECT M.[MESA] AS [NumConta],
-CASE WHEN MAX(M.[Nº Cupom Entrega]) IS NOT NULL OR MAX(M.[Formulario]) = 'Entrega' THEN 'Entrega'
-     WHEN MAX(M.[Nº Cupom Balcão]) IS NOT NULL OR MAX(M.[Formulario]) IN ('Balcão', 'Balcao') THEN 'Balcão'
-     WHEN MAX(M.[Formulario]) IN ('Cartão', 'Cartao') THEN 'Cartão'
-     ELSE 'Mesa' END AS [TipoTela],
-ISNULL(MAX(M.[Forma Pagamento]), 'DINHEIRO') AS [TipoPagamento],
-SUM(M.[Quantidade] * M.[Preço]) AS [ValorSubtotal],
-SUM(ISNULL(M.[Valor Desconto], 0)) AS [ValorDesconto],
-SUM(ISNULL(M.[AcrescimoFracionado], 0)) AS [ValorAcrescimo],
-SUM(M.[Quantidade] * M.[Preço]) - SUM(ISNULL(M.[Valor Desconto], 0)) + SUM(ISNULL(M.[AcrescimoFracionado], 0)) AS [ValorTotal]
-FROM [Movimentação] M
-WHERE M.[MESA] IS NOT NULL AND ISNULL(M.[ItemCancelado], 0) = 0 AND ISNULL(M.[Encerrado], 0) = 0
-AND M.[Data/Hora] < @DataMovimento
-GROUP BY M.[MESA]
-ORDER BY M.[MESA]
+-- the accounts still open in [Movimentação] from before the business day, one row per account,
+-- for 066 to settle each through the screen it was opened on, under the number that screen takes:
+-- a delivery's order, a counter's pending coupon, a table's or card's number
+SELECT A.[NumConta], A.[TipoTela],
+ISNULL(MAX(A.[Forma Pagamento]), 'DINHEIRO') AS [TipoPagamento],
+SUM(A.[Quantidade] * A.[Preço]) AS [ValorSubtotal],
+SUM(ISNULL(A.[Valor Desconto], 0)) AS [ValorDesconto],
+SUM(ISNULL(A.[AcrescimoFracionado], 0)) AS [ValorAcrescimo],
+SUM(A.[Quantidade] * A.[Preço]) - SUM(ISNULL(A.[Valor Desconto], 0)) + SUM(ISNULL(A.[AcrescimoFracionado], 0)) AS [ValorTotal]
+FROM (SELECT M.[Quantidade], M.[Preço], M.[Valor Desconto], M.[AcrescimoFracionado], M.[Forma Pagamento],
+  CASE WHEN M.[Nº Cupom Entrega] IS NOT NULL THEN M.[Nº Cupom Entrega] WHEN M.[Nº Cupom Balcão] IS NOT NULL THEN M.[Nº Cupom Balcão] ELSE M.[MESA] END AS [NumConta],
+  CASE WHEN M.[Nº Cupom Entrega] IS NOT NULL OR M.[Formulario] = 'Entrega' THEN 'Entrega'
+       WHEN M.[Nº Cupom Balcão] IS NOT NULL OR M.[Formulario] IN ('Balcão', 'Balcao') THEN 'Balcão'
+       WHEN M.[Formulario] IN ('Cartão', 'Cartao') THEN 'Cartão'
+       ELSE 'Mesa' END AS [TipoTela]
+  FROM [Movimentação] M
+  WHERE M.[MESA] IS NOT NULL AND ISNULL(M.[ItemCancelado], 0) = 0 AND ISNULL(M.[Encerrado], 0) = 0
+  AND M.[Data/Hora] < @DataMovimento) A
+GROUP BY A.[TipoTela], A.[NumConta]
+ORDER BY A.[TipoTela], A.[NumConta]
 GO
 CREATE PROCEDURE [Cancela_Saida_Entregador]
 @Pedido int = NULL
 AS
--- the driver's dispatch of a delivery order undone: no driver, no departure, no return, no trip
+-- a delivery order's departure undone, with a driver or picked up at the counter (the delivery
+-- screen's "cancel dispatch or pickup"): no driver, no departure, no return, no trip
 UPDATE [Movimentação] SET [Nome Funcionário] = NULL, [Horário Saída] = NULL, [Hora Retorno] = NULL, [Tempo Viagem] = NULL WHERE [Nº Cupom Entrega] = @Pedido
 GO
 CREATE PROCEDURE [Entrega_F8]

@@ -34,7 +34,7 @@ Public Class Entregas3Tests
         Ambiente.Consulta("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Valor Desconto], [Formulario], [Forma Pagamento], [Data/Hora], [ItemCancelado]) VALUES " &
                           "(926802, NULL, 601, 'PIZZA', 2, 10, 1, 'Mesa', NULL, '" & ontem & " 20:00', 0), " &
                           "(926802, NULL, 602, 'SUCO', 1, 5, 0, 'Mesa', NULL, '" & ontem & " 20:05', 1), " &
-                          "(926803, 926803, 601, 'PIZZA', 1, 30, 0, 'Entrega', 'CHEQUE', '" & ontem & " 21:00', 0), " &
+                          "(926803, 926813, 601, 'PIZZA', 1, 30, 0, 'Entrega', 'CHEQUE', '" & ontem & " 21:00', 0), " &
                           "(926804, NULL, 601, 'PIZZA', 1, 30, 0, 'Mesa', NULL, GETDATE(), 0)")
         Dim tipo As Type = GetType(RecebeVendasPendente.DadosPagamentoPendenteTo).Assembly.GetType("RecebeVendasPendente.PagamentoContaPendenteBo")
         Dim bo As Object = Activator.CreateInstance(tipo)
@@ -45,7 +45,8 @@ Public Class Entregas3Tests
         ' the cancelled item is left out, the discount taken off
         Assert.Equal(20D, mesa.ValorSubtotal)
         Assert.Equal(19D, mesa.ValorTotal)
-        Dim entrega = contas.Single(Function(c) c.NumConta = 926803)
+        ' a delivery is listed under its order number, which the delivery screen takes
+        Dim entrega = contas.Single(Function(c) c.NumConta = 926813)
         Assert.Equal("Entrega", entrega.TipoTela)
         Assert.Equal("CHEQUE", entrega.TipoPagamento)
         Assert.Equal(30D, entrega.ValorTotal)
