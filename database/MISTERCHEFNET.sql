@@ -4339,7 +4339,9 @@ CREATE TABLE [Mesas Agrupadas] (
 [Homem] varchar(100) NULL,
 [Valor Consumação] decimal(18,4) NULL,
 [Valor Consumação Homem] decimal(18,4) NULL,
-[Valor Consumação Mulher] decimal(18,4) NULL
+[Valor Consumação Mulher] decimal(18,4) NULL,
+[Operador] varchar(100) NULL,
+[Data/Hora] datetime NULL
 )
 GO
 CREATE TABLE [MIX_MODELO_LOJA] (
