@@ -107,36 +107,39 @@ WHERE [Mesa Origem] = CONVERT(varchar(100), @Origem) AND [Mesa Destino] = CONVER
   AND ISNULL([Impresso], 0) = ISNULL(@Impresso, 0)
 ORDER BY [Data/Hora]
 GO
--- the transfer's items marked as printed (or not) on the transfer slip
+-- the transfer's items not yet on a transfer slip marked as printed there (or as not printed)
 CREATE PROCEDURE [Item_Transferido_Impresso_Update]
 @Origem int = NULL,
 @Destino int = NULL,
 @Impresso bit = NULL
 AS
 UPDATE [Transferencia Mesa] SET [Impresso] = @Impresso
-WHERE [Mesa Origem] = CONVERT(varchar(100), @Origem) AND [Mesa Destino] = CONVERT(varchar(100), @Destino)
+WHERE [Mesa Origem] = CONVERT(varchar(100), @Origem) AND [Mesa Destino] = CONVERT(varchar(100), @Destino) AND ISNULL([Impresso], 0) = 0
 GO
--- a row when the table has items for the production point not yet printed there
+-- a row when the table has items for the production point to print: those of its open order not yet
+-- printed there, or, where the slip prints every item again (@IncluiAnteriores, ImprimirPedidos'
+-- "ImprimirItensAnteriores"), any of its items
 CREATE PROCEDURE [ImpressaoProducaoChecaExiste]
 @Mesa int = NULL,
 @PontoProducao varchar(100) = NULL,
-@Encerrado bit = NULL
+@IncluiAnteriores bit = NULL
 AS
 SELECT DISTINCT [MESA] AS [Mesa] FROM [Movimentação]
-WHERE [MESA] = @Mesa AND [Local Impressão] = @PontoProducao AND ISNULL([Impresso], 0) = 0 AND ISNULL([Encerrado], 0) = ISNULL(@Encerrado, 0)
+WHERE [MESA] = @Mesa AND [Local Impressão] = @PontoProducao
+  AND (ISNULL(@IncluiAnteriores, 0) = 1 OR (ISNULL([Impresso], 0) = 0 AND ISNULL([Encerrado], 0) = 0))
 GO
--- the table's items the production point's slip prints: those not yet printed there
+-- the table's items the production point's slip prints (as ImpressaoProducaoChecaExiste finds them)
 CREATE PROCEDURE [Impresso_Producao_Seleciona_Produtos]
 @Mesa int = NULL,
 @PontoProducao varchar(100) = NULL,
 @Loja int = NULL,
-@Encerrado bit = NULL
+@IncluiAnteriores bit = NULL
 AS
 SELECT M.[Contador Unico], M.[Contador Inteiros], M.[Código Produto], M.[Nome Produto], M.[Quantidade], M.[Adicional], M.[Observação],
   M.[Comanda], M.[Operador], (SELECT MAX(F.[Nome Funcionário]) FROM [Funcionários] F WHERE F.[Código Funcionário] = M.[Garçom]) AS [Nome Funcionário]
 FROM [Movimentação] M
-WHERE M.[MESA] = @Mesa AND M.[Local Impressão] = @PontoProducao AND ISNULL(M.[Impresso], 0) = 0
-  AND ISNULL(M.[Encerrado], 0) = ISNULL(@Encerrado, 0) AND (@Loja IS NULL OR M.[Loja Cliente] = @Loja)
+WHERE M.[MESA] = @Mesa AND M.[Local Impressão] = @PontoProducao AND (@Loja IS NULL OR M.[Loja Cliente] = @Loja)
+  AND (ISNULL(@IncluiAnteriores, 0) = 1 OR (ISNULL(M.[Impresso], 0) = 0 AND ISNULL(M.[Encerrado], 0) = 0))
 ORDER BY M.[Contador Inteiros], M.[Contador Unico]
 GO
 -- the production point's items marked as printed
