@@ -400,7 +400,8 @@ Partial Public Class ClasseFuncoesGerais
         ' name goes to the \\destination\Spool share.
         If Trim(UCase(DestinoArquivoImpressao)) = Configuracoes.Config.ConsultaNomePC() Then
           NomeArquivoImpressao = "C:\Ms\Spool\" & Identifica_Versao & RetornaControleImpressao & ".txt"
-            If Directory.Exists(Path.GetDirectoryName(NomeArquivoImpressao)) = False Then
+            ' the folder is taken with the platform's separator (Mono's Path does not split at "\")
+            If Directory.Exists(Path.GetDirectoryName(NomeArquivoImpressao.Replace("\", Path.DirectorySeparatorChar))) = False Then
                 MsgBox("O seguinte caminho para o ponto de impressão de produção " & PTProducao & " não está acessível: '" & Path.GetDirectoryName(NomeArquivoImpressao) & "'.", MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
                 MsgErro = True
                 GoTo fim
