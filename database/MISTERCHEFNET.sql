@@ -12060,11 +12060,25 @@ AS
 SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
 GO
 CREATE PROCEDURE [MovimentaçãoSelecionaProdutoLista]
-@Auxiliar decimal(18,4) = NULL,
-@p2 decimal(18,4) = NULL,
+@Mesa int = NULL,
+@Encerrado int = NULL,
 @loja int = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@loja IS NULL OR [loja] = @loja)
+-- @Encerrado: 1 the items already closed, 0 those still open, any other value all of them;
+-- an item written without its store (Vendas_Geral_Inserir_Produto has none) is the till's own.
+-- With each item its product's promotion (the promotion on, today's weekday on, its dates and
+-- hours, a percentage or a price), which the list applies to the item's original price
+SELECT M.*,
+CAST(CASE WHEN E.[Promo Habilitado] IN ('1', 'True', 'S') THEN 1 ELSE 0 END AS bit) AS [Promocao],
+CAST(CASE WHEN (CASE DATEPART(weekday, GETDATE()) WHEN 1 THEN E.[Promo Domingo] WHEN 2 THEN E.[Promo Segunda] WHEN 3 THEN E.[Promo Terça] WHEN 4 THEN E.[Promo Quarta] WHEN 5 THEN E.[Promo Quinta] WHEN 6 THEN E.[Promo Sexta] ELSE E.[Promo Sabado] END) IN ('1', 'True', 'S') THEN 1 ELSE 0 END AS bit) AS [PromocaoHabilitada],
+E.[Promo Data Inicio] AS [PromoDataInicio], E.[Promo Data Fim] AS [PromoDataFim],
+E.[Promo Hora Inicio] AS [PromoHoraInicio], E.[Promo Hora Fim] AS [PromoHoraFim],
+CAST(CASE WHEN ISNULL(E.[Promo Percentual], 0) > 0 THEN 1 ELSE 0 END AS bit) AS [PromoPercentual],
+CASE WHEN ISNULL(E.[Promo Percentual], 0) > 0 THEN E.[Promo Percentual] ELSE E.[Promo Preço] END AS [Preco_Promo]
+FROM [Movimentação] M LEFT JOIN [Estoque] E ON E.[Código Produto] = M.[Código Produto] AND E.[Loja] = ISNULL(M.[loja], ISNULL(@loja, 1))
+WHERE M.[MESA] = @Mesa AND (@loja IS NULL OR ISNULL(M.[loja], @loja) = @loja)
+  AND (@Encerrado NOT IN (0, 1) OR ISNULL(M.[Encerrado], 0) = @Encerrado)
+ORDER BY M.[Contador Unico]
 GO
 CREATE PROCEDURE [MovimentaçãoSelecionaTudoMesa]
 @MESA int = NULL

@@ -1,3 +1,4 @@
+Imports System.Data
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
@@ -38,7 +39,7 @@ Public Class VendasTests
         Ambiente.Consulta("DELETE FROM [ITEM_ORCAMENTO] WHERE [ID_ORCAMENTO] IN (SELECT [ID_ORCAMENTO] FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente & "); " &
                           "DELETE FROM [DAV_EMITIDOS] WHERE [ID_REFERENCIA] IN (SELECT [ID_ORCAMENTO] FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente & "); " &
                           "DELETE FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente & "; " &
-                          "DELETE FROM [Movimentação] WHERE [MESA] = " & Mesa & "; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
+                          "DELETE FROM [Movimentação] WHERE [MESA] = " & Mesa & "; DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa & "; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
                           "DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cliente & "; " &
                           "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR [Nome Produto] IN ('TESTE TAXA', 'TESTE SERVICO')")
     End Sub
@@ -117,21 +118,16 @@ Public Class VendasTests
         Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [ORCAMENTO] WHERE [Código Cliente] = " & Cliente).Rows.Count)
     End Sub
 
-    ' J-054-49: a table opened with two items at the table screen (table number, code, quantity,
-    ' an empty Enter ends the order): the items are the table's in [Movimentação] and the screen
-    ' is back at the table prompt
-    <Fact>
-    Public Sub MesaAbertaComItens()
-        ' the sales selector's choice "Mesa"
+    ' the table screen as the sales selector's "Mesa" opens it on a signed-in terminal: a plain
+    ' licence (no terminal server), the configuration's terminal number and the operator's
+    ' session row, which the screen checks (and ends the program without)
+    Private Shared Function MesaAbre(ByVal passos As Action(Of FRM_Vendas_Cartao_Consumo, Action(Of String))) As List(Of String)
         ComCLS.FrmVenda = "Mesa"
-        ' a plain licence (no terminal server): the configuration gives the terminal its number
         Licenca_TerminalServer = "0"
         Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
-        ' the operator's session on this terminal, as his sign-in at the start leaves it
         Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
         Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
-        Dim prompt As String = ""
-        Dim mensagens = Tela.Abre(Of FRM_Vendas_Cartao_Consumo)(Sub() FuncoesDados.FrmVendaCartao(Nothing, False),
+        Return Tela.Abre(Of FRM_Vendas_Cartao_Consumo)(Sub() FuncoesDados.FrmVendaCartao(Nothing, False),
             Sub(t)
                 Dim digita = Sub(texto As String)
                                  If texto IsNot Nothing Then CType(Membro(t, "txtInputDado"), Control).Text = texto
@@ -145,23 +141,71 @@ Public Class VendasTests
                         Application.DoEvents()
                         Threading.Thread.Sleep(50)
                     End While
+                    ' table number, code, quantity 1 (empty Enter), an empty Enter ends the order
                     digita(CStr(Mesa))
                     digita(CStr(Produto1))
-                    digita(Nothing)         ' quantity 1
+                    digita(Nothing)
                     digita(CStr(Produto2))
                     digita(Nothing)
-                    digita(Nothing)         ' ends the order
-                    prompt = CType(Membro(t, "lblOperacoes"), Control).Text
+                    digita(Nothing)
+                    passos(t, digita)
                 Finally
                     t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
                 End Try
             End Sub)
+    End Function
+
+    ' J-054-49: a table opened with two items at the table screen: the items are the table's in
+    ' [Movimentação] and the screen is back at the table prompt
+    <Fact>
+    Public Sub MesaAbertaComItens()
+        Dim prompt As String = ""
+        Dim mensagens = MesaAbre(Sub(t, digita) prompt = CType(Membro(t, "lblOperacoes"), Control).Text)
         Dim itens = Ambiente.Consulta("SELECT [Código Produto], [Quantidade], [Preço] FROM [Movimentação] WHERE [MESA] = " & Mesa & " ORDER BY [Código Produto]")
         Assert.True(itens.Rows.Count = 2, String.Join(" / ", mensagens))
         Assert.Equal(CDbl(Produto1), CDbl(itens.Rows(0)("Código Produto")))
         Assert.Equal(10D, CDec(itens.Rows(0)("Preço")))
         Assert.Equal(2.5D, CDec(itens.Rows(1)("Preço")))
         Assert.Equal("Mesa", prompt)
+    End Sub
+
+    ' J-054-49: the table's check (F4, the people count, Enter) printed on the till printer (its
+    ' spool file, which the print manager sends to the printer) and the table closed
+    <Fact>
+    Public Sub MesaContaImpressaEFechada()
+        Dim spool = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/Spool")
+        Dim antes = IO.Directory.GetFiles(spool)
+        ' reports and checks on the till printer, as the store's peripherals settings say
+        Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [ImprimirRelatoriosImpressoraCaixa] = 1")
+        ' the PAF-ECF requirements a passed licence check leaves (its file's profile and items),
+        ' none of them (LII) keeping reports off the till printer
+        Dim requisitos = Config.dsPafRequisitos
+        Config.dsPafRequisitos = New DataSet()
+        Config.dsPafRequisitos.Tables.Add().Columns.AddRange({New DataColumn("Perfil"), New DataColumn("DscItem")})
+        Dim mensagens As List(Of String)
+        Try
+            mensagens = MesaAbre(Sub(t, digita)
+                                     CType(Membro(t, "txtInputDado"), Control).Text = CStr(Mesa)
+                                     Tela.Clica(t, "btnMenuFechamento_Conta")
+                                     Assert.Equal("Nº Pessoas", CType(Membro(t, "lblOperacoes"), Control).Text)
+                                     CType(Membro(t, "txtInputDado"), Control).Text = "2"
+                                     Tela.Clica(t, "btnMenuFechamento_Conta")
+                                 End Sub)
+        Finally
+            Config.dsPafRequisitos = requisitos
+            Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [ImprimirRelatoriosImpressoraCaixa] = 0")
+        End Try
+        Dim impressos = IO.Directory.GetFiles(spool).Except(antes).ToList()
+        Assert.True(impressos.Count = 1, String.Join(" / ", mensagens))
+        Dim texto = IO.File.ReadAllText(impressos(0), Text.Encoding.Default)
+        ' the table, its two items (names cut to the column) and each of two people's share of
+        ' 12,50 plus the 10% service
+        Assert.True(texto.Contains("Mesa: " & Mesa), texto)
+        Assert.Equal(2, Text.RegularExpressions.Regex.Matches(texto, "TESTE PRODUT +1").Count)
+        Assert.Contains("TOTAL P/ PESSOA  6,88", texto)
+        Dim conta = Ambiente.Consulta("SELECT [Nº Pessoas] FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+        Assert.True(conta.Rows.Count = 1, String.Join(" / ", mensagens))
+        Assert.Equal(2, CInt(conta.Rows(0)(0)))
     End Sub
 
 End Class
