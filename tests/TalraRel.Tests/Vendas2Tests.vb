@@ -1,0 +1,98 @@
+Imports System.Data
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The till's sales (J-054-46..76) in PDV mode: a counter sale of two seeded products paid in
+''' cash, on an open register of this terminal, with the operator's session as his sign-in leaves it.
+''' </summary>
+Public Class Vendas2Tests
+    Implements IDisposable
+
+    Private Const Produto1 As Integer = 992811
+    Private Const Produto2 As Integer = 992812
+    Private Const Caixa As String = "28"
+
+    Public Sub New()
+        Ambiente.Prepara()
+        Limpa()
+        For Each p In {Produto1, Produto2}
+            Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+                              "VALUES (" & p & ", 'TESTE BALCAO " & p & "', " & If(p = Produto1, "8", "3.5") & ", 1, 0, 'F', 0, 0, 100, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Licenca_Office = False
+        Config.Licenca_NFCe = False
+        Config.CaixaNumero = "1"
+        Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"})
+        ComCLS.FrmVenda = Nothing
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & "); " &
+                          "DELETE FROM [Caixa] WHERE [Nº Caixa] = " & Caixa & "; DELETE FROM [Recebimentos] WHERE [Nº Caixa] = " & Caixa & "; " &
+                          "DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = " & Caixa & "; " &
+                          "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")")
+    End Sub
+
+    ' the till as a passed licence check with NFC-e starts it (mInicio "PDV"), on register 28
+    ' opened today, with the operator's session on this terminal
+    Private Shared Sub Pdv()
+        Config.Licenca_NFCe = True
+        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Licenca_Office = True
+        Licenca_TerminalServer = "0"
+        Config.ConfigUsuarioCodigo = "1"
+        Config.ConfigUsuarioNome = "ADMINISTRADOR"
+        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
+        Config.CaixaNumero = Caixa
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 50, 'ADMINISTRADOR', 1, " & Caixa & ", '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+    End Sub
+
+    ' J-054-47: a counter sale at the till (PDV mode with NFC-e): each product's code (its name
+    ' shown as it is typed) and quantity 1; both items are on the sale's list with their prices and
+    ' the total, and in [Movimentação] as the counter's items
+    <Fact>
+    Public Sub BalcaoVendeDoisProdutos()
+        Pdv()
+        ComCLS.FrmVenda = "Balcão"
+        Dim nomes As New List(Of String)
+        Dim itens As Integer
+        Dim total As String = ""
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
+            Sub(t)
+                Dim digita = Sub(texto As String)
+                                 If texto IsNot Nothing Then CType(Membro(t, "txtInputDado"), Control).Text = texto
+                                 ' a code's key release looks the product up, as typing it does
+                                 If texto <> "" AndAlso CType(Membro(t, "lblOperacoes"), Control).Text = "Código" Then t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
+                                 t.AnalisaEnter(False)
+                                 Application.DoEvents()
+                             End Sub
+                Try
+                    For Each p In {Produto1, Produto2}
+                        digita(CStr(p))
+                        nomes.Add(CType(Membro(t, "lblExibicao"), Control).Text)
+                        digita(Nothing)
+                    Next
+                    itens = CType(Membro(t, "lstProduto"), ListView).Items.Cast(Of ListViewItem)().Count(Function(i) i.Text <> "")
+                    total = CType(Membro(t, "txtTotal"), Control).Text
+                Finally
+                    ' the screen refuses any close but its own Fim
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Assert.Equal({"TESTE BALCAO " & Produto1, "TESTE BALCAO " & Produto2}, nomes)
+        Assert.True(itens = 2, String.Join(" / ", mensagens))
+        Assert.Contains("11,50", total)
+        Dim movimento = Ambiente.Consulta("SELECT [Código Produto], [Preço], [MESA] FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") ORDER BY [Código Produto]")
+        Assert.Equal(2, movimento.Rows.Count)
+        Assert.Equal(3.5D, CDec(movimento.Rows(1)("Preço")))
+    End Sub
+
+End Class
