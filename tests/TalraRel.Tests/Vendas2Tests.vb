@@ -95,4 +95,49 @@ Public Class Vendas2Tests
         Assert.Equal(3.5D, CDec(movimento.Rows(1)("Preço")))
     End Sub
 
+    ' J-054-51: the counter sale's empty Enter opens its payment with the sale's total, and cash
+    ' above it shows the change
+    <Fact>
+    Public Sub BalcaoAbrePagamentoComTroco()
+        Pdv()
+        ComCLS.FrmVenda = "Balcão"
+        Dim total As String = "não abriu"
+        Dim troco As String = ""
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.OfType(Of FRM_Pagamento)().Where(Function(x) x.Visible).ToList()
+                                         relogio.Stop()
+                                         total = f.txtTotal.Text
+                                         CType(Membro(f, "txtDinheiro"), Control).Text = "20,00"
+                                         Application.DoEvents()
+                                         troco = f.txtTrocoDiferenca.Text
+                                         ' the screen closes through its Fim only: let the test's close through
+                                         f.GetType().GetField("AllowClose", Flags).SetValue(f, True)
+                                         f.Close()
+                                     Next
+                                 End Sub
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
+            Sub(t)
+                Dim digita = Sub(texto As String)
+                                 If texto IsNot Nothing Then CType(Membro(t, "txtInputDado"), Control).Text = texto
+                                 If texto <> "" AndAlso CType(Membro(t, "lblOperacoes"), Control).Text = "Código" Then t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
+                                 t.AnalisaEnter(False)
+                                 Application.DoEvents()
+                             End Sub
+                Try
+                    For Each p In {Produto1, Produto2}
+                        digita(CStr(p))
+                        digita(Nothing)
+                    Next
+                    relogio.Start()
+                    digita("")
+                Finally
+                    relogio.Dispose()
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Assert.True(total.Contains("11,50"), total & ": " & String.Join(" / ", mensagens))
+        Assert.Contains("8,50", troco)
+    End Sub
+
 End Class
