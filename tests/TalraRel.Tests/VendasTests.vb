@@ -208,4 +208,28 @@ Public Class VendasTests
         Assert.Equal(2, CInt(conta.Rows(0)(0)))
     End Sub
 
+    ' J-054-56: the table map (Vendas ▸ Mapa de Vendas) lists an open table with the open icon,
+    ' and the open amount counts its items
+    <Fact>
+    Public Sub MapaMostraMesaAberta()
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([MESA], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Encerrado], [Data/Hora], [Terminal]) VALUES " &
+                          "(" & Mesa & ", " & Produto1 & ", 'TESTE PRODUTO', 2, 10, 'MESA ABERTA', 0, GETDATE(), 1)")
+        ' the menu item's steps: FrmVenda "Mesa", PageLoad, then the screen
+        ComCLS.FrmVenda = "Mesa"
+        Dim mapa As New FRM_Vendas_Mapa_Mesas
+        Dim icone As Integer = -1
+        Dim aberto As String = ""
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Mapa_Mesas)(Sub()
+                                                                mapa.PageLoad()
+                                                                mapa.ShowDialog()
+                                                            End Sub,
+            Sub(t)
+                Dim item = CType(Membro(t, "lstMapa"), ListView).Items.Cast(Of ListViewItem)().FirstOrDefault(Function(i) i.Text = CStr(Mesa))
+                If item IsNot Nothing Then icone = item.ImageIndex
+                aberto = CType(Membro(t, "txtEmAberto"), Control).Text
+            End Sub)
+        Assert.True(icone = 0, String.Join(" / ", mensagens))
+        Assert.True(CDec(aberto) >= 20D, aberto)
+    End Sub
+
 End Class
