@@ -107,7 +107,9 @@ Partial Public Module FuncoesDados
     Public ResponsavelCotacao As String
     Public Tempo_Teste As Date
     Public TotalCalculadora As String
-    Public UsarCLS As New ClassesMisterChefNet.ClasseFuncoesGerais
+    ' the older edition's name for the module's library object (ComCLS): one object, so what a
+    ' screen sets under one name (FrmVenda, the sale screen's mode) the other reads
+    Public UsarCLS As ClassesMisterChefNet.ClasseFuncoesGerais = ComCLS
     Public ecf_TerminouChecagem As Boolean
 
     Public ComSEG As New ClassesMisterChefNet.ClasseSegurancaInterna

@@ -32,7 +32,7 @@ Public Class Vendas2Tests
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & "); " &
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR [MESA] = -928; " &
                           "DELETE FROM [Caixa] WHERE [Nº Caixa] = " & Caixa & "; DELETE FROM [Recebimentos] WHERE [Nº Caixa] = " & Caixa & "; " &
                           "DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = " & Caixa & "; " &
                           "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")")
@@ -138,6 +138,33 @@ Public Class Vendas2Tests
             End Sub)
         Assert.True(total.Contains("11,50"), total & ": " & String.Join(" / ", mensagens))
         Assert.Contains("8,50", troco)
+    End Sub
+
+    ' J-054-74: the online sales view (Manutenção ▸ Vendas On Line ▸ Balcão) lists the terminal
+    ' with a counter sale open and, chosen, its items' total
+    <Fact>
+    Public Sub VendasOnLineBalcaoMostraTerminal()
+        Tela.Retaguarda()
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([MESA], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Encerrado], [Data/Hora], [Terminal]) VALUES " &
+                          "(-928, " & Produto1 & ", 'TESTE BALCAO', 3, 8, 0, GETDATE(), 928)")
+        ComCLS.FrmVenda = "Balcão"
+        Dim total As String = ""
+        Dim terminais As New List(Of String)
+        Dim mensagens = Tela.Abre(Of FRM_Visualiza_Vendas_OnLine)(Sub() Call New FRM_Visualiza_Vendas_OnLine().ShowDialog(),
+            Sub(t)
+                Dim lista = CType(Membro(t, "ListViewMapaTerminais"), ListView)
+                terminais.AddRange(lista.Items.Cast(Of ListViewItem)().Select(Function(x) x.Text))
+                Dim item = lista.Items.Cast(Of ListViewItem)().FirstOrDefault(Function(x) x.Text = "928")
+                If item IsNot Nothing Then
+                    ' the terminal chosen with Enter
+                    item.Selected = True
+                    t.GetType().GetMethod("SelecionaTerminal", Flags).Invoke(t, Nothing)
+                    Application.DoEvents()
+                    total = CType(Membro(t, "txtTotalProdutos"), Control).Text
+                End If
+            End Sub)
+        Assert.True(terminais.Contains("928"), String.Join(",", terminais) & ": " & String.Join(" / ", mensagens))
+        Assert.True(total.Contains("24,00"), total & ": " & String.Join(" / ", mensagens))
     End Sub
 
 End Class
