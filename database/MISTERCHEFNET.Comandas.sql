@@ -20,7 +20,8 @@ CREATE PROCEDURE [Status_Mesa_Delete]
 @arz_Numero int = NULL,
 @arz_Terminal decimal(18,4) = NULL
 AS
-DELETE FROM [Status Mesa] WHERE ([arz Numero] = @arz_Numero OR @arz_Numero = 0) AND [arz Terminal] = @arz_Terminal
+-- a number 0 releases every number of the terminal; a terminal 0 (Liberar Mesa e Cartão Travado) releases the number on any terminal
+DELETE FROM [Status Mesa] WHERE ([arz Numero] = @arz_Numero OR @arz_Numero = 0) AND ([arz Terminal] = @arz_Terminal OR @arz_Terminal = 0)
 GO
 -- the sequence number a sale's items share when the caller gives none (VendeProdutoMovimento)
 CREATE PROCEDURE [Vendas_Inserir_Produto_Seleciona_Sequencia]

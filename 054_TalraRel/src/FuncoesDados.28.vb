@@ -10,7 +10,7 @@ Partial Module FuncoesDados
 
 
     Public WithEvents FRM_Query As Frm_Teclado_Querty_Touch
-    Public WithEvents FRM_Teclado As FRM_Teclado_Input_Padrao
+    Public WithEvents FRM_Teclado As New FRM_Teclado_Input_Padrao
 
 
     ''' <summary>

@@ -167,4 +167,46 @@ Public Class Vendas2Tests
         Assert.True(total.Contains("24,00"), total & ": " & String.Join(" / ", mensagens))
     End Sub
 
+    ' J-054-75: a table left locked by another terminal (Manutenção ▸ Liberar Mesa e Cartão
+    ' Travado): the operator's password on the keypad, the table's number on the number pad, and
+    ' the table is free with the program's message
+    <Fact>
+    Public Sub MesaTravadaLiberada()
+        Tela.Retaguarda()
+        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & ComSEG.CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
+        Ambiente.Consulta("DELETE FROM [Status Mesa] WHERE [arz Numero] = 928; Execute Status_Mesa_Insert 928, 77")
+        ComCLS.FrmVenda = "Mesa"
+        Dim mensagens As New List(Of String)
+        Dim digitar As New Queue(Of String)({"1", "4321", "928"})
+        ' the sign-in keypad (FRM_Senha) and the number pad take what is typed, Enter after each
+        Dim teclas As New Timer With {.Interval = 200}
+        AddHandler teclas.Tick, Sub()
+                                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso (TypeOf x Is FRM_Senha OrElse TypeOf x Is FRM_Teclado_Input_Padrao)).ToList()
+                                        If digitar.Count = 0 Then Return
+                                        Dim teclado = CType(Membro(f, "ControleTeclado1"), TecladoTouch.ControleTeclado)
+                                        CType(Membro(teclado, "txtDisplay"), TextBox).Text = digitar.Dequeue()
+                                        GetType(TecladoTouch.ControleTeclado).GetMethod("btEnter", Flags).Invoke(teclado, Nothing)
+                                    Next
+                                End Sub
+        Dim caixas As New Timer With {.Interval = 200}
+        AddHandler caixas.Tick, Sub()
+                                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                        mensagens.Add(CStr(Membro(f, "msgbox_text")))
+                                        f.Close()
+                                    Next
+                                End Sub
+        teclas.Start()
+        caixas.Start()
+        Dim liberada As Boolean
+        Try
+            liberada = FuncoesDados.LiberaNumeroTravado()
+        Finally
+            teclas.Dispose()
+            caixas.Dispose()
+        End Try
+        Assert.True(liberada, String.Join(" / ", mensagens))
+        Assert.Contains("Mesa ou cartão destravado com sucesso !", mensagens)
+        Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [Status Mesa] WHERE [arz Numero] = 928").Rows.Count)
+    End Sub
+
 End Class
