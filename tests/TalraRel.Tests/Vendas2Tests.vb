@@ -17,8 +17,8 @@ Public Class Vendas2Tests
         Ambiente.Prepara()
         Limpa()
         For Each p In {Produto1, Produto2}
-            Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
-                              "VALUES (" & p & ", 'TESTE BALCAO " & p & "', " & If(p = Produto1, "8", "3.5") & ", 1, 0, 'F', 0, 0, 100, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+            Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos], [Subgrupo], [Não exibir no cardápio], [ExibirComoAdicional]) " &
+                              "VALUES (" & p & ", 'TESTE BALCAO " & p & "', " & If(p = Produto1, "8", "3.5") & ", 1, 0, 'F', 0, 0, 100, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0, 'TESTE SUB28', 0, 0)")
         Next
     End Sub
 
@@ -207,6 +207,30 @@ Public Class Vendas2Tests
         Assert.True(liberada, String.Join(" / ", mensagens))
         Assert.Contains("Mesa ou cartão destravado com sucesso !", mensagens)
         Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [Status Mesa] WHERE [arz Numero] = 928").Rows.Count)
+    End Sub
+
+    ' J-054-58: the price lookup (Consulta de Produtos) lists the store's products with their
+    ' prices, among them the two seeded ones
+    <Fact>
+    Public Sub ConsultaPrecosListaProdutos()
+        Tela.Retaguarda()
+        Dim precos As New Dictionary(Of String, String)
+        Dim mensagens = Tela.Abre(Of FRM_Lista_Produtos)(Sub() FuncoesDados.TelaCardapio(0, "Cardápio", apenasConsulta:=True),
+            Sub(t)
+                Dim grade = CType(Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                ' the list opens on the subgroups: the seeded products' one, chosen (double click)
+                grade.FocusedRowHandle = Enumerable.Range(0, grade.DataRowCount).First(Function(l) grade.GetRowCellValue(l, "Subgrupo").ToString() = "TESTE SUB28")
+                t.GetType().GetMethod("SelecionaLinhaGrid", Flags).Invoke(t, {True})
+                ' and its products in the list beside
+                Dim produtos = CType(CType(Membro(t, "GridControl1"), DevExpress.XtraGrid.GridControl).MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+                For linha = 0 To produtos.DataRowCount - 1
+                    Dim nome = produtos.GetRowCellValue(linha, "Nome Produto")?.ToString()
+                    If nome IsNot Nothing AndAlso nome.StartsWith("TESTE BALCAO") Then precos(nome) = produtos.GetRowCellValue(linha, "Preço Venda").ToString()
+                Next
+            End Sub)
+        Assert.True(precos.Count = 2, String.Join(" / ", mensagens))
+        Assert.Contains("8", precos("TESTE BALCAO " & Produto1))
+        Assert.Contains("3,5", precos("TESTE BALCAO " & Produto2))
     End Sub
 
 End Class
