@@ -20,7 +20,7 @@ AS
 -- @SelecaoLojas: the screen's store condition (e.g. ([Pedidos Compras Entregues].Loja =1))
 DECLARE @Comando nvarchar(4000)
 SET @Comando = N'SELECT [Pedidos Compras Entregues].[Data Entrega], [Pedidos Compras Entregues].[Código Produto], ISNULL([Nome Produto], ''PRODUTO DELETADO'') AS [Nome Produto], [Unidade Compra],'
-SET @Comando = @Comando + N' [Pedidos Compras Entregues].[Grupo], [Pedidos Compras Entregues].[Subgrupo], [Pedidos Compras Entregues].[Fornecedor], [Pedidos Compras Entregues].[Quantidade Entregue] AS [Quantidade], [Pedidos Compras Entregues].[Quantidade Entregue] * [Preço] AS [Valor]'
+SET @Comando = @Comando + N' [Pedidos Compras Entregues].[Grupo], [Pedidos Compras Entregues].[Subgrupo], [Pedidos Compras Entregues].[Fornecedor], [Pedidos Compras Entregues].[Quantidade Entregue] AS [Quantidade], [Pedidos Compras Entregues].[Quantidade Entregue] * [Estoque].[Preço] AS [Valor]'
 SET @Comando = @Comando + N' FROM [Pedidos Compras Entregues] LEFT OUTER JOIN [Estoque] ON [Pedidos Compras Entregues].[Código Produto] = [Estoque].[Código Produto] AND [Pedidos Compras Entregues].[Loja] = [Estoque].[Loja]'
 SET @Comando = @Comando + N' WHERE ISNULL([Deletado], 0) = 0'
 IF @Bonificados = 1 AND @NaoBonificados = 0 SET @Comando = @Comando + N' AND [Bonificado] = 1'
@@ -42,7 +42,7 @@ DECLARE @Colunas nvarchar(1000)
 DECLARE @Comando nvarchar(4000)
 SET @Colunas = N'[Pedidos Compras Entregues].[Código Produto], [Nome Produto], [Unidade Compra], [Pedidos Compras Entregues].[Grupo], [Pedidos Compras Entregues].[Subgrupo]'
 IF @Fornecedor = 1 SET @Colunas = @Colunas + N', [Pedidos Compras Entregues].[Fornecedor]'
-SET @Comando = N'SELECT ' + @Colunas + N', AVG([Preço]) AS [Valor] FROM [Pedidos Compras Entregues]'
+SET @Comando = N'SELECT ' + @Colunas + N', AVG([Estoque].[Preço]) AS [Valor] FROM [Pedidos Compras Entregues]'
 SET @Comando = @Comando + N' INNER JOIN [Estoque] ON [Pedidos Compras Entregues].[Código Produto] = [Estoque].[Código Produto] AND [Pedidos Compras Entregues].[Loja] = [Estoque].[Loja] WHERE'
 IF @Bonificados = 1 SET @Comando = @Comando + N' [Bonificado] = 1 AND'
 SET @Comando = @Comando + N' ISNULL([Deletado], 0) = 0 AND [Pedidos Compras Entregues].[Data Entrega] >= @Inicio AND [Pedidos Compras Entregues].[Data Entrega] < DATEADD(day, 1, @Fim) AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), N'1 = 1')
@@ -64,7 +64,7 @@ DECLARE @Comando nvarchar(4000)
 SET @Colunas = N'[Pedidos Compras Entregues].[Código Produto], [Nome Produto], [Unidade Compra], [Pedidos Compras Entregues].[Grupo], [Pedidos Compras Entregues].[Subgrupo]'
 IF @Fornecedor = 1 SET @Colunas = @Colunas + N', [Pedidos Compras Entregues].[Fornecedor]'
 SET @Comando = N'SELECT ' + REPLACE(@Colunas, N'[Nome Produto]', N'ISNULL([Nome Produto], ''PRODUTO DELETADO'') AS [Nome Produto]')
-SET @Comando = @Comando + N', SUM([Pedidos Compras Entregues].[Quantidade Entregue]) AS [Quantidade], SUM([Pedidos Compras Entregues].[Quantidade Entregue] * [Preço]) AS [Valor]'
+SET @Comando = @Comando + N', SUM([Pedidos Compras Entregues].[Quantidade Entregue]) AS [Quantidade], SUM([Pedidos Compras Entregues].[Quantidade Entregue] * [Estoque].[Preço]) AS [Valor]'
 SET @Comando = @Comando + N' FROM [Pedidos Compras Entregues] LEFT OUTER JOIN [Estoque] ON [Pedidos Compras Entregues].[Código Produto] = [Estoque].[Código Produto] AND [Pedidos Compras Entregues].[Loja] = [Estoque].[Loja] WHERE'
 IF @Bonificados = 1 AND @NaoBonificados = 0 SET @Comando = @Comando + N' [Bonificado] = 1 AND'
 IF @Bonificados = 0 AND @NaoBonificados = 1 SET @Comando = @Comando + N' ISNULL([Bonificado], 0) = 0 AND'

@@ -3145,7 +3145,6 @@ CREATE TABLE [Estoque] (
 [Pagamento] varchar(100) NULL,
 [Quantidade Entregue] decimal(18,4) NULL,
 [Quantidade Pedido] decimal(18,4) NULL,
-[Data Entrega] datetime NULL,
 [Preço] decimal(18,4) NULL,
 [Contador] int NULL,
 [Local Produção] varchar(100) NULL,
@@ -5519,7 +5518,15 @@ CREATE TABLE [Pedidos Compras Entregues] (
 [COFINS Aliquota Percentual] decimal(18,4) NULL,
 [COFINS Aliquota Valor] decimal(18,4) NULL,
 [COFINS Base Calculo] decimal(18,4) NULL,
-[COFINS Valor] decimal(18,4) NULL
+[COFINS Valor] decimal(18,4) NULL,
+[Preço] decimal(18,4) NULL,
+[Alíquota ICMS] decimal(18,4) NULL,
+[Tributo ICMS] varchar(100) NULL,
+[Valor ICMS ST] decimal(18,4) NULL,
+[Valor Frete] decimal(18,4) NULL,
+[Valor Seguro] decimal(18,4) NULL,
+[Valor Desconto] decimal(18,4) NULL,
+[Valor Acrescimo] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Pedidos Recebidos Central Entrega] (

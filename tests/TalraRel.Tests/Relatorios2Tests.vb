@@ -1,0 +1,87 @@
+Imports System.Windows.Forms
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
+
+''' <summary>
+''' More reports of Relatórios ▸ Descritivos (J-054-124..148), opened from FRM_Relatorios by their
+''' number as RelatoriosTests does, behind the licence check, on rows each test seeds.
+''' </summary>
+Public Class Relatorios2Tests
+    Implements IDisposable
+
+    Private Const Dia As String = "2026-11-03"
+
+    Public Sub New()
+        Tela.Retaguarda()
+        Licenca_Multilojas = False
+        Limpa()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Licenca_Multilojas = False
+        Licenca_Office = False
+        Limpa()
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Nome Produto] LIKE 'TESTE I32B%'")
+        Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE I32B%'")
+        Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE I32B%'")
+    End Sub
+
+    ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
+    Private Shared Function AbreRelatorio(Of T As Form)(ByVal numero As String, ByVal passos As Action(Of T)) As List(Of String)
+        Return Tela.Abre(Of T)(
+            Sub()
+                Dim lista As New FRM_Relatorios
+                lista.Show()
+                Try
+                    Dim grade = CType(Tela.Membro(lista, "GridView2"), GridView)
+                    grade.FocusedRowHandle = Enumerable.Range(0, grade.DataRowCount).First(Function(i) grade.GetRowCellDisplayText(i, "Numero Relatorio") = numero)
+                    Tela.Clica(lista, "btnMenuOperacoesSeleciona")
+                Finally
+                    lista.Close()
+                End Try
+            End Sub, passos)
+    End Function
+
+    ''' <summary>Sets the screen's period and presses its filter button.</summary>
+    Private Shared Sub Filtra(ByVal t As Form, ByVal inicio As Date, ByVal fim As Date, Optional ByVal botao As String = "btFiltrar")
+        CType(Tela.Membro(t, "txtDataInicio"), DevExpress.XtraEditors.DateEdit).DateTime = inicio
+        CType(Tela.Membro(t, "txtDataFim"), DevExpress.XtraEditors.DateEdit).DateTime = fim
+        CType(Tela.Membro(t, botao), Control).GetType().GetMethod("PerformClick").Invoke(Tela.Membro(t, botao), Nothing)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The rows of the grid whose <paramref name="campo"/> is <paramref name="valor"/>.</summary>
+    Private Shared Function Linhas(ByVal t As Form, ByVal grade As String, ByVal campo As String, ByVal valor As String) As List(Of Integer)
+        Dim vista = CType(Tela.Membro(t, grade), GridView)
+        Return Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellDisplayText(i, campo)) = valor).ToList()
+    End Function
+
+    Private Shared Function Valor(ByVal t As Form, ByVal grade As String, ByVal linha As Integer, ByVal campo As String) As Object
+        Return CType(Tela.Membro(t, grade), GridView).GetRowCellValue(linha, campo)
+    End Function
+
+    ' J-054-133 report 20, Compras de Produtos (Pedidos Entregues): each delivered item of the period
+    ' with its price, value and taxes; not a deleted one
+    <Fact>
+    Public Sub Relatorio20PedidosEntregues()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade Compra], [Preço]) VALUES (993220, 1, 'TESTE I32B FARINHA', 'KG', 9)")
+        Ambiente.Consulta("INSERT INTO [Pedidos Compras Entregues] ([CÓDIGO PRODUTO], [Loja], [Fornecedor], [Deletado], [Data Entrega], [Nº Pedido], [NF], [Quantidade Entregue], [Preço], [Valor], [CFOP], [Alíquota ICMS], [Valor Frete]) VALUES (993220, 1, 'TESTE I32B MOINHO', 0, '" & Dia & "', 993220, '5501', 10, 4, 40, '1102', 18, 2.5)")
+        Ambiente.Consulta("INSERT INTO [Pedidos Compras Entregues] ([CÓDIGO PRODUTO], [Loja], [Fornecedor], [Deletado], [Data Entrega], [Nº Pedido], [NF], [Quantidade Entregue], [Preço], [Valor]) VALUES (993220, 1, 'TESTE I32B MOINHO', 1, '" & Dia & "', 993221, '5502', 3, 4, 12)")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasProdutosPedidoEntregue)("20",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Fornecedor", "TESTE I32B MOINHO")
+                Assert.Single(l)
+                Assert.Equal("TESTE I32B FARINHA", CStr(Valor(t, "GridView2", l(0), "Nome Produto")))
+                Assert.Equal("5501", CStr(Valor(t, "GridView2", l(0), "NF")))
+                Assert.Equal(4D, CDec(Valor(t, "GridView2", l(0), "Preço")))
+                Assert.Equal(40D, CDec(Valor(t, "GridView2", l(0), "Valor")))
+                Assert.Equal(18D, CDec(Valor(t, "GridView2", l(0), "Alíquota ICMS")))
+                Assert.Equal(2.5D, CDec(Valor(t, "GridView2", l(0), "Valor Frete")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+End Class
