@@ -427,7 +427,7 @@ Partial Public Class FRM_Relatorio_ProdutoHappyHour_Por_Hora
             cAuxSQL = cAuxSQL & "ON E.[Código Produto] = P.[Código Produto] "
             cAuxSQL = cAuxSQL & "LEFT JOIN [FORNECEDORES] F "
             cAuxSQL = cAuxSQL & "ON E.[Cod_Fornecedor_ST] = F.[Código Fornecedor] "
-            cAuxSQL = cAuxSQL & "WHERE ISNULL(ProdutoHappyHour, 0) = 1 AND "
+            cAuxSQL = cAuxSQL & "WHERE ISNULL(P.ProdutoHappyHour, 0) = 1 AND "
 
 
             cAuxSQL = cAuxSQL & Chr(9) & "P.[" & DataRefencia2 & "] >= " & crtData(txtDataInicio.Text) & " AND P.[" & DataRefencia2 & "] <= " & crtData(txtDataFim.Text)

@@ -27,6 +27,7 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Nome Produto] LIKE 'TESTE I32B%'")
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE I32B%'")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE I32B%'")
+        Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I32B%'")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -81,6 +82,26 @@ Public Class Relatorios2Tests
                 Assert.Equal(40D, CDec(Valor(t, "GridView2", l(0), "Valor")))
                 Assert.Equal(18D, CDec(Valor(t, "GridView2", l(0), "Alíquota ICMS")))
                 Assert.Equal(2.5D, CDec(Valor(t, "GridView2", l(0), "Valor Frete")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-137 report 84, Produtos Happy Hour por Hora: the happy-hour sales of the period by hour of
+    ' the chosen subgroups; not a sale out of happy hour
+    <Fact>
+    Public Sub Relatorio84HappyHourPorHora()
+        Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Descrição], [Grupo], [Loja]) VALUES ('TESTE I32B CHOPES', 'SUBGRUPO', 1)")
+        For Each venda In {"2, 18, '1'", "1, 19, '1'", "5, 18, NULL"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Subgrupo], [Loja], [Data Caixa], [Data Venda], [Composição], [Preço], [Quantidade], [Hora], [ProdutoHappyHour]) VALUES (993284, 'TESTE I32B CHOPE', 'TESTE I32B CHOPES', 1, '" & Dia & "', '" & Dia & "', 0, 8, " & venda & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_ProdutoHappyHour_Por_Hora)("84",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia), "btnFiltrar")
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE I32B CHOPE")
+                Assert.Single(l)
+                Assert.Equal(2D, CDec(Valor(t, "GridView2", l(0), "18")))
+                Assert.Equal(1D, CDec(Valor(t, "GridView2", l(0), "19")))
+                Assert.Equal(3D, CDec(Valor(t, "GridView2", l(0), "Total")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
