@@ -28,6 +28,7 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE I32B%'")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE I32B%'")
         Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I32B%'")
+        Ambiente.Consulta("DELETE FROM [SetoresVenda] WHERE [Setor] LIKE 'TESTE I32B%'")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -101,6 +102,29 @@ Public Class Relatorios2Tests
                 Assert.Single(l)
                 Assert.Equal(2D, CDec(Valor(t, "GridView2", l(0), "18")))
                 Assert.Equal(1D, CDec(Valor(t, "GridView2", l(0), "19")))
+                Assert.Equal(3D, CDec(Valor(t, "GridView2", l(0), "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-137 report 83, Produtos Vendidos por Setor: the quantities sold in the period by the
+    ' checked sectors; not those of a sector unchecked on the screen
+    <Fact>
+    Public Sub Relatorio83VendasPorSetor()
+        For Each setor In {"TESTE I32B BAR", "TESTE I32B SALAO"}
+            Ambiente.Consulta("INSERT INTO [SetoresVenda] ([CorTela], [Setor], [IDTIPOTELA], [Ativo], [Tela], [DataCriacao], [DataModificacao]) VALUES ('0;0;0', '" & setor & "', 1, 1, 'BALCAO', '" & Dia & "', '" & Dia & "')")
+        Next
+        For Each venda In {"'TESTE I32B BAR', 2", "'TESTE I32B BAR', 1", "'TESTE I32B SALAO', 4"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Grupo], [Loja], [Data Caixa], [Composição], [Preço], [Setor], [Quantidade]) VALUES (993283, 'TESTE I32B CAIPIRINHA', 'BEBIDAS', 1, '" & Dia & "', 0, 12, " & venda & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutosVendidosPorSetor)("83",
+            Sub(t)
+                Dim setores = CType(Tela.Membro(t, "GridView1"), GridView)
+                setores.SetRowCellValue(Linhas(t, "GridView1", "Setor", "TESTE I32B SALAO").Single(), "Marcar", False)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE I32B CAIPIRINHA")
+                Assert.Single(l)
+                Assert.Equal("TESTE I32B BAR", CStr(Valor(t, "GridView2", l(0), "Setor")))
                 Assert.Equal(3D, CDec(Valor(t, "GridView2", l(0), "Total")))
             End Sub)
         Assert.Empty(mensagens)
