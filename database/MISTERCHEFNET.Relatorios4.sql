@@ -17,3 +17,31 @@ AND (ISNULL(@Setores, '') = '' OR CHARINDEX(',' + ISNULL(P.[Setor], '') + ',', '
 GROUP BY P.[Loja], P.[Setor], P.[Grupo], P.[Subgrupo], P.[Código Produto], P.[Nome Produto]
 ORDER BY P.[Loja], P.[Setor], P.[Grupo], P.[Subgrupo], P.[Nome Produto]
 GO
+CREATE PROCEDURE [Proc_Rel_87_Registro_Analitico_Movimento_Diario]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Multilojas bit = 0,
+@Periodo bit = 0,
+@Caixa bit = 0,
+@Lojas varchar(4000) = NULL,
+@NFCe bit = 0,
+@SAT bit = 0
+AS
+-- report 87: the analytic record of the daily movement, the sales (products, not their parts) of the till days
+-- of the period by store, day (by period and till when asked), tax situation, CFOP, CST and rate, with their
+-- total, ICMS/ISS base (the taxed sales) and tax; @Lojas: the chosen stores, each followed by a comma;
+-- @NFCe / @SAT: the NFC-e / SAT receipts (neither: the other receipts)
+SELECT P.[Loja], P.[Data Caixa] AS [Data movimento],
+CASE WHEN @Periodo = 1 THEN P.[Período] END AS [Periodo], CASE WHEN @Caixa = 1 THEN P.[Nº Caixa] END AS [Nº Caixa],
+P.[Tributo], P.[CFOP], P.[CST], ISNULL(P.[Imposto], 0) AS [Aliquota],
+SUM(P.[Quantidade] * P.[Preço]) AS [ValorTotal],
+SUM(CASE WHEN ISNULL(P.[Imposto], 0) > 0 THEN P.[Quantidade] * P.[Preço] ELSE 0 END) AS [BaseCalculoIcmsIss],
+SUM(P.[Quantidade] * P.[Preço] * ISNULL(P.[Imposto], 0) / 100) AS [ValorIcmsIss]
+FROM [Produto] P
+WHERE ISNULL(P.[Composição], 0) = 0 AND P.[Data Caixa] >= @DataInicio AND P.[Data Caixa] <= @DataFim
+AND CHARINDEX(',' + CAST(P.[Loja] AS varchar(20)) + ',', ',' + REPLACE(@Lojas, ' ', '')) > 0
+AND ((@NFCe = 1 AND ISNULL(P.[NFCe], 0) = 1) OR (@SAT = 1 AND ISNULL(P.[SAT], 0) = 1)
+OR (@NFCe = 0 AND @SAT = 0 AND ISNULL(P.[NFCe], 0) = 0 AND ISNULL(P.[SAT], 0) = 0))
+GROUP BY P.[Loja], P.[Data Caixa], CASE WHEN @Periodo = 1 THEN P.[Período] END, CASE WHEN @Caixa = 1 THEN P.[Nº Caixa] END, P.[Tributo], P.[CFOP], P.[CST], ISNULL(P.[Imposto], 0)
+ORDER BY P.[Loja], P.[Data Caixa], 3, 4, P.[Tributo], P.[CFOP], P.[CST]
+GO

@@ -26,6 +26,7 @@ Public Class Relatorios2Tests
     Private Shared Sub Limpa()
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Nome Produto] LIKE 'TESTE I32B%'")
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE I32B%'")
+        Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE I32B%'")
         Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I32B%'")
         Ambiente.Consulta("DELETE FROM [SetoresVenda] WHERE [Setor] LIKE 'TESTE I32B%'")
@@ -126,6 +127,36 @@ Public Class Relatorios2Tests
                 Assert.Single(l)
                 Assert.Equal("TESTE I32B BAR", CStr(Valor(t, "GridView2", l(0), "Setor")))
                 Assert.Equal(3D, CDec(Valor(t, "GridView2", l(0), "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ''' <summary>A sale of the day in till 9332: product, quantity, price, tax situation, rate, CFOP, CST, NFC-e.</summary>
+    Private Shared Sub VendaNoCaixa(ByVal valores As String)
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Tributo], [Imposto], [CFOP], [CST], [NFCe], [Loja], [Nº Caixa], [Período], [Data Caixa], [Composição]) VALUES (" & valores & ", 1, 9332, 'NOITE', '" & Dia & "', 0)")
+    End Sub
+
+    ' J-054-141 report 87, Registro Analítico do Movimento Diário: the day's NFC-e sales of the till by
+    ' tax situation, CFOP, CST and rate, with their total, ICMS base and tax; not a receipt of another kind
+    <Fact>
+    Public Sub Relatorio87RegistroAnalitico()
+        VendaNoCaixa("993287, 'TESTE I32B PRATO', 2, 10, 'T', 18, '5102', '000', 1")
+        VendaNoCaixa("993288, 'TESTE I32B SALADA', 1, 10, 'T', 18, '5102', '000', 1")
+        VendaNoCaixa("993289, 'TESTE I32B REFRI', 3, 5, 'F', 0, '5405', '060', 1")
+        VendaNoCaixa("993287, 'TESTE I32B PRATO', 4, 10, 'T', 18, '5102', '000', 0")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Registro_Analitico_Movimento_Diario)("87",
+            Sub(t)
+                CType(Tela.Membro(t, "chkCaixa"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView1", "Nº Caixa", "9332")
+                Assert.Equal(2, l.Count)
+                Dim tributado = l.Single(Function(i) CStr(Valor(t, "GridView1", i, "CFOP")) = "5102")
+                Assert.Equal(30D, CDec(Valor(t, "GridView1", tributado, "ValorTotal")))
+                Assert.Equal(30D, CDec(Valor(t, "GridView1", tributado, "BaseCalculoIcmsIss")))
+                Assert.Equal(5.4D, CDec(Valor(t, "GridView1", tributado, "ValorIcmsIss")))
+                Dim substituido = l.Single(Function(i) CStr(Valor(t, "GridView1", i, "CFOP")) = "5405")
+                Assert.Equal(15D, CDec(Valor(t, "GridView1", substituido, "ValorTotal")))
+                Assert.Equal(0D, CDec(Valor(t, "GridView1", substituido, "ValorIcmsIss")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
