@@ -45,3 +45,24 @@ OR (@NFCe = 0 AND @SAT = 0 AND ISNULL(P.[NFCe], 0) = 0 AND ISNULL(P.[SAT], 0) = 
 GROUP BY P.[Loja], P.[Data Caixa], CASE WHEN @Periodo = 1 THEN P.[Período] END, CASE WHEN @Caixa = 1 THEN P.[Nº Caixa] END, P.[Tributo], P.[CFOP], P.[CST], ISNULL(P.[Imposto], 0)
 ORDER BY P.[Loja], P.[Data Caixa], 3, 4, P.[Tributo], P.[CFOP], P.[CST]
 GO
+CREATE PROCEDURE [Relatorio_Combos_Vendidos]
+@sLOJAS varchar(4000) = NULL,
+@sCOMBOS varchar(4000) = NULL,
+@dDATA_INI datetime = NULL,
+@dDATA_FIM datetime = NULL
+AS
+-- report 82: the combos sold in the period by store, combo and day: how many, the combo's price (its items),
+-- its discount, the discounts and the total; @sLOJAS and @sCOMBOS: the chosen stores and combos, separated by commas
+SELECT V.[NumLoja], C.[Descricao], COUNT(*) AS [QtdCombosVendidos], SUM(V.[Valor]) / COUNT(*) AS [ValorCombo],
+ISNULL(V.[ValorDesconto], 0) AS [ValorDescontoUnit], SUM(ISNULL(V.[ValorDesconto], 0)) AS [ValorDescontoTotal],
+SUM(V.[Valor]) - SUM(ISNULL(V.[ValorDesconto], 0)) AS [ValorTotal], V.[DataVenda]
+FROM (SELECT L.[NumLoja], L.[CodigoCombo], L.[ValorDesconto], CAST(L.[DataVenda] AS date) AS [DataVenda],
+ISNULL((SELECT SUM(I.[Valor] * I.[Quantidade]) FROM [CombosVendidosItens Local] I WHERE I.[ComboVendidoId] = L.[ID]), 0) AS [Valor]
+FROM [CombosVendidos local] L
+WHERE L.[DataVenda] >= @dDATA_INI AND L.[DataVenda] < DATEADD(day, 1, @dDATA_FIM)
+AND CHARINDEX(',' + CAST(L.[NumLoja] AS varchar(20)) + ',', ',' + REPLACE(@sLOJAS, ' ', '') + ',') > 0
+AND CHARINDEX(',' + CAST(L.[CodigoCombo] AS varchar(20)) + ',', ',' + REPLACE(@sCOMBOS, ' ', '') + ',') > 0) V
+INNER JOIN [Combo] C ON C.[codigo] = V.[CodigoCombo] AND C.[CodigoLoja] = V.[NumLoja]
+GROUP BY V.[NumLoja], C.[Descricao], ISNULL(V.[ValorDesconto], 0), V.[DataVenda]
+ORDER BY V.[NumLoja], C.[Descricao], V.[DataVenda]
+GO

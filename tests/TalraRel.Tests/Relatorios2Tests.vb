@@ -27,6 +27,9 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Nome Produto] LIKE 'TESTE I32B%'")
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE I32B%'")
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nº Caixa] = 9332")
+        Ambiente.Consulta("DELETE FROM [Combo] WHERE [codigo] = 9382")
+        Ambiente.Consulta("DELETE FROM [CombosVendidos local] WHERE [CodigoCombo] = 9382")
+        Ambiente.Consulta("DELETE FROM [CombosVendidosItens Local] WHERE [ComboId] = 9382")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE I32B%'")
         Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I32B%'")
         Ambiente.Consulta("DELETE FROM [SetoresVenda] WHERE [Setor] LIKE 'TESTE I32B%'")
@@ -157,6 +160,29 @@ Public Class Relatorios2Tests
                 Dim substituido = l.Single(Function(i) CStr(Valor(t, "GridView1", i, "CFOP")) = "5405")
                 Assert.Equal(15D, CDec(Valor(t, "GridView1", substituido, "ValorTotal")))
                 Assert.Equal(0D, CDec(Valor(t, "GridView1", substituido, "ValorIcmsIss")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-141 report 82, Combos Vendidos: the combos of the chosen list sold in the period, how many,
+    ' at what price and discount; not one sold on another day
+    <Fact>
+    Public Sub Relatorio82CombosVendidos()
+        Ambiente.Consulta("INSERT INTO [Combo] ([codigo], [CodigoLoja], [Descricao], [ValorDesconto]) VALUES (9382, 1, 'TESTE I32B COMBO', 3)")
+        For Each venda In {"1, '" & Dia & " 20:15'", "2, '" & Dia & " 21:40'", "3, '2026-11-04 12:00'"}
+            Dim id = "11111111-2222-3333-4444-55555555938" & venda.Substring(0, 1)
+            Ambiente.Consulta("INSERT INTO [CombosVendidos local] ([ID], [NumLoja], [CodigoCombo], [ValorDesconto], [DataVenda]) VALUES ('" & id & "', 1, 9382, 3, " & venda.Substring(3) & ")")
+            Ambiente.Consulta("INSERT INTO [CombosVendidosItens Local] ([ComboVendidoId], [ComboId], [Valor], [Quantidade]) VALUES ('" & id & "', 9382, 10, 2)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Combos_Vendidos)("82",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Descricao", "TESTE I32B COMBO")
+                Assert.Single(l)
+                Assert.Equal(2, CInt(Valor(t, "GridView2", l(0), "QtdCombosVendidos")))
+                Assert.Equal(20D, CDec(Valor(t, "GridView2", l(0), "ValorCombo")))
+                Assert.Equal(6D, CDec(Valor(t, "GridView2", l(0), "ValorDescontoTotal")))
+                Assert.Equal(34D, CDec(Valor(t, "GridView2", l(0), "ValorTotal")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
