@@ -66,3 +66,43 @@ INNER JOIN [Combo] C ON C.[codigo] = V.[CodigoCombo] AND C.[CodigoLoja] = V.[Num
 GROUP BY V.[NumLoja], C.[Descricao], ISNULL(V.[ValorDesconto], 0), V.[DataVenda]
 ORDER BY V.[NumLoja], C.[Descricao], V.[DataVenda]
 GO
+CREATE PROCEDURE [Relatorio_Venda_Sintetica]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Modelo int = 0,
+@Area int = 0,
+@Categorias varchar(4000) = NULL
+AS
+-- report 81: the synthetic sales of the period: each product (not the parts of a composed one) of the chosen
+-- subgroups with its quantity, average price, discount, total and share of the sales, and on each row the totals
+-- of the period: receipts (QTDEVENDA) and their value, average ticket, people served (a day's average too), items
+-- sold (VOLUME), cancelled items and their value, drawer openings (each receipt and each cash drop), the products'
+-- total, the cash drops (DESPESA) and the receipts less the drops (DIFERENCA);
+-- @Modelo / @Area: the stores of that model / area (0: all); @Categorias: the subgroups quoted, as 'A','B' (empty: all)
+DECLARE @Lojas TABLE ([Loja] int)
+INSERT INTO @Lojas ([Loja]) SELECT [Código Loja] FROM [Lojas]
+WHERE (ISNULL(@Area, 0) = 0 OR [CODIGO_AREA] = @Area) AND (ISNULL(@Modelo, 0) = 0 OR [ID_MODELOLOJA] = CAST(@Modelo AS varchar(50)))
+IF ISNULL(@Area, 0) = 0 AND ISNULL(@Modelo, 0) = 0 INSERT INTO @Lojas ([Loja]) SELECT DISTINCT [Loja] FROM [Produto] WHERE [Data Caixa] >= @DataInicio AND [Data Caixa] <= @DataFim AND [Loja] NOT IN (SELECT [Loja] FROM @Lojas)
+DECLARE @QtdeVenda decimal(18,4), @TotalVenda decimal(18,4), @Atendimento decimal(18,4), @Dias int, @Gaveta int, @Despesa decimal(18,4)
+SELECT @QtdeVenda = COUNT(*), @TotalVenda = ISNULL(SUM([Valor Total]), 0), @Atendimento = ISNULL(SUM(ISNULL([Número Pessoas], 1)), 0), @Dias = COUNT(DISTINCT [Data Caixa])
+FROM [Caixa] WHERE ISNULL([Sangria], 0) = 0 AND [Valor Total] > 0 AND [Data Caixa] >= @DataInicio AND [Data Caixa] <= @DataFim AND [Loja] IN (SELECT [Loja] FROM @Lojas)
+SELECT @Despesa = ISNULL(SUM(ABS([Valor Total])), 0) FROM [Caixa] WHERE [Sangria] = 1 AND [Data Caixa] >= @DataInicio AND [Data Caixa] <= @DataFim AND [Loja] IN (SELECT [Loja] FROM @Lojas)
+SELECT @Gaveta = COUNT(*) FROM [Caixa] WHERE ([Sangria] = 1 OR [Valor Total] > 0) AND [Data Caixa] >= @DataInicio AND [Data Caixa] <= @DataFim AND [Loja] IN (SELECT [Loja] FROM @Lojas)
+DECLARE @VolumeCancelado decimal(18,4), @TotalCancelado decimal(18,4)
+SELECT @VolumeCancelado = ISNULL(SUM([Quantidade]), 0), @TotalCancelado = ISNULL(SUM([Quantidade] * [Preço]), 0) FROM [Pedidos Cancelados]
+WHERE [Data Caixa] >= @DataInicio AND [Data Caixa] <= @DataFim AND [Loja] IN (SELECT [Loja] FROM @Lojas)
+DECLARE @Vendas TABLE ([SubGrupo] varchar(100), [Nome Produto] varchar(255), [Quantidade] decimal(18,4), [Valor] decimal(18,4), [Desconto] decimal(18,4))
+INSERT INTO @Vendas SELECT [Subgrupo], [Nome Produto], SUM([Quantidade]), SUM([Quantidade] * [Preço]), SUM(ISNULL([DESCONTO], 0)) FROM [Produto]
+WHERE ISNULL([Composição], 0) = 0 AND [Data Caixa] >= @DataInicio AND [Data Caixa] <= @DataFim AND [Loja] IN (SELECT [Loja] FROM @Lojas)
+AND (ISNULL(@Categorias, '') = '' OR CHARINDEX('''' + ISNULL([Subgrupo], '') + '''', @Categorias) > 0)
+GROUP BY [Subgrupo], [Nome Produto]
+DECLARE @TotalGeral decimal(18,4), @Volume decimal(18,4)
+SELECT @TotalGeral = ISNULL(SUM([Valor] - [Desconto]), 0), @Volume = ISNULL(SUM([Quantidade]), 0) FROM @Vendas
+SELECT [SubGrupo], [Nome Produto], [Quantidade] AS [QTDEVENDAPRODUTO], CASE WHEN [Quantidade] <> 0 THEN [Valor] / [Quantidade] ELSE 0 END AS [PRECOPRODUTO],
+[Desconto] AS [DESCONTOPRODUTO], [Valor] - [Desconto] AS [VLRTOTALPRODUTO], CASE WHEN @TotalGeral <> 0 THEN ([Valor] - [Desconto]) * 100 / @TotalGeral ELSE 0 END AS [PERCENTUALVENDAS],
+@QtdeVenda AS [QTDEVENDA], @TotalVenda AS [TOTALVENDA], CASE WHEN @QtdeVenda <> 0 THEN @TotalVenda / @QtdeVenda ELSE 0 END AS [TICKETMEDIOVENDA],
+@Atendimento AS [TOTALATENDIMENTO], @Volume AS [VOLUME], @VolumeCancelado AS [VOLUMEVENDACANCELADA], @TotalCancelado AS [TOTALVENDACANCELADA],
+CASE WHEN @Dias <> 0 THEN @Atendimento / @Dias ELSE 0 END AS [MEDIAATENDIMENTODIA], @Gaveta AS [ABERTURAGAVETA], @TotalGeral AS [TOTALGERALVENDA],
+@Despesa AS [DESPESA], @TotalVenda - @Despesa AS [DIFERENCA]
+FROM @Vendas ORDER BY [SubGrupo], [Nome Produto]
+GO

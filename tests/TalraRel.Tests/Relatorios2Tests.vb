@@ -28,6 +28,7 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE I32B%'")
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Combo] WHERE [codigo] = 9382")
+        Ambiente.Consulta("DELETE FROM [Caixa] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [CombosVendidos local] WHERE [CodigoCombo] = 9382")
         Ambiente.Consulta("DELETE FROM [CombosVendidosItens Local] WHERE [ComboId] = 9382")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE I32B%'")
@@ -185,5 +186,35 @@ Public Class Relatorios2Tests
                 Assert.Equal(34D, CDec(Valor(t, "GridView2", l(0), "ValorTotal")))
             End Sub)
         Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-140 report 81, Venda Sintética: each product sold in the period with its quantity, price,
+    ' total and share, and the period's receipts, average ticket, cash drops and what is left
+    <Fact>
+    Public Sub Relatorio81VendaSintetica()
+        Const Dia81 As String = "2026-10-23"
+        For Each venda In {"'TESTE I32B SUCO', 'TESTE I32B SUCOS', 2, 5", "'TESTE I32B SUCO', 'TESTE I32B SUCOS', 1, 5", "'TESTE I32B BOLO', 'TESTE I32B DOCES', 1, 5"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Subgrupo], [Quantidade], [Preço], [Loja], [Nº Caixa], [Data Caixa], [Composição]) VALUES (993281, " & venda & ", 1, 9332, '" & Dia81 & "', 0)")
+        Next
+        For Each movimento In {"93281, 30, 0", "93282, 20, 0", "93283, -10, 1"}
+            Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Valor Total], [Sangria], [Repique]) VALUES (1, '" & Dia81 & "', 9332, " & movimento & ", 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Venda_Sintetica)("81",
+            Sub(t)
+                Filtra(t, CDate(Dia81), CDate(Dia81))
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE I32B SUCO")
+                Assert.Single(l)
+                Assert.Equal(3D, CDec(Valor(t, "GridView2", l(0), "QTDEVENDAPRODUTO")))
+                Assert.Equal(5D, CDec(Valor(t, "GridView2", l(0), "PRECOPRODUTO")))
+                Assert.Equal(15D, CDec(Valor(t, "GridView2", l(0), "VLRTOTALPRODUTO")))
+                Assert.Equal(75D, CDec(Valor(t, "GridView2", l(0), "PERCENTUALVENDAS")))
+                Assert.Equal(2D, CDec(Valor(t, "GridView2", l(0), "QTDEVENDA")))
+                Assert.Equal(25D, CDec(Valor(t, "GridView2", l(0), "TICKETMEDIOVENDA")))
+                Assert.Equal(10D, CDec(Valor(t, "GridView2", l(0), "DESPESA")))
+                Assert.Equal(40D, CDec(Valor(t, "GridView2", l(0), "DIFERENCA")))
+            End Sub)
+        ' only the store-area list's failure on opening: its query orders a UNION by a source column, which the
+        ' SQL Server stand-in does not take
+        Assert.All(mensagens, Sub(m) Assert.True(m.Contains("Desc_Area") OrElse m.StartsWith("Erro: Cannot find table 0"), m))
     End Sub
 End Class
