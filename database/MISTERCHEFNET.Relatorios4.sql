@@ -106,3 +106,37 @@ CASE WHEN @Dias <> 0 THEN @Atendimento / @Dias ELSE 0 END AS [MEDIAATENDIMENTODI
 @Despesa AS [DESPESA], @TotalVenda - @Despesa AS [DIFERENCA]
 FROM @Vendas ORDER BY [SubGrupo], [Nome Produto]
 GO
+CREATE PROCEDURE [Relatorio_Mapa_Resumo_ECF]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Loja int = NULL
+AS
+-- report 67: the ECF summary map, each Z reduction of the store's fiscal printers in the period (the fiscal books):
+-- its grand total, gross sale (the grand total's rise), cancellations, discounts (the rest of the rise), net sale,
+-- ISS, exempt, not taxed and substituted totals, and each ICMS rate (TP 01..08) with its base and tax
+SELECT [Data Movimento], [Nº ECF Estabelecimento] AS [Nº ECF], [Contador Z Final] AS [CRZ], [coo final] AS [COO],
+CAST([tg final] AS decimal(18,4)) AS [Totalizador Geral], CAST([tg final] AS decimal(18,4)) - ISNULL([tg inicial], 0) AS [Venda Bruta],
+ISNULL([Cancelamentos], 0) AS [Totalizador de Cancelamentos],
+CAST([tg final] AS decimal(18,4)) - ISNULL([tg inicial], 0) - ISNULL([Cancelamentos], 0) - ISNULL([Valor Contabil], 0) AS [Totalizador de Descontos],
+ISNULL([Valor Contabil], 0) AS [Venda Líquida], ISNULL([ISS], 0) AS [Valor ISS], ISNULL([Isento], 0) AS [Totalizador de Insenção],
+ISNULL([Nao Tributado], 0) AS [Totalizador de Nao Incidencia], ISNULL([Base Retencao 1], 0) + ISNULL([Base Retencao 2], 0) + ISNULL([Base Retencao 3], 0) AS [Totalizador de Substituição],
+CASE WHEN [Aliquota 1] IS NOT NULL THEN 'T' END AS [Tipo TP 01], [Aliquota 1] AS [TP 01], [Base ICMS 1] AS [Base Calculo TP 01], [Valor ICMS 1] AS [Valor TP 01],
+CASE WHEN [Aliquota 2] IS NOT NULL THEN 'T' END AS [Tipo TP 02], [Aliquota 2] AS [TP 02], [Base ICMS 2] AS [Base Calculo TP 02], [Valor ICMS 2] AS [Valor TP 02],
+CASE WHEN [Aliquota 3] IS NOT NULL THEN 'T' END AS [Tipo TP 03], [Aliquota 3] AS [TP 03], [Base ICMS 3] AS [Base Calculo TP 03], [Valor ICMS 3] AS [Valor TP 03],
+CASE WHEN [Aliquota 4] IS NOT NULL THEN 'T' END AS [Tipo TP 04], [Aliquota 4] AS [TP 04], [Base ICMS 4] AS [Base Calculo TP 04], [Valor ICMS 4] AS [Valor TP 04],
+CASE WHEN [Aliquota 5] IS NOT NULL THEN 'T' END AS [Tipo TP 05], [Aliquota 5] AS [TP 05], [Base ICMS 5] AS [Base Calculo TP 05], [Valor ICMS 5] AS [Valor TP 05],
+CASE WHEN [Aliquota 6] IS NOT NULL THEN 'T' END AS [Tipo TP 06], [Aliquota 6] AS [TP 06], [Base ICMS 6] AS [Base Calculo TP 06], [Valor ICMS 6] AS [Valor TP 06],
+CASE WHEN [Aliquota 7] IS NOT NULL THEN 'T' END AS [Tipo TP 07], [Aliquota 7] AS [TP 07], [Base ICMS 7] AS [Base Calculo TP 07], [Valor ICMS 7] AS [Valor TP 07],
+CASE WHEN [Aliquota 8] IS NOT NULL THEN 'T' END AS [Tipo TP 08], [Aliquota 8] AS [TP 08], [Base ICMS 8] AS [Base Calculo TP 08], [Valor ICMS 8] AS [Valor TP 08],
+CAST(NULL AS varchar(1)) AS [Tipo TP 09], CAST(NULL AS decimal(18,4)) AS [TP 09], CAST(NULL AS decimal(18,4)) AS [Base Calculo TP 09], CAST(NULL AS decimal(18,4)) AS [Valor TP 09],
+CAST(NULL AS varchar(1)) AS [Tipo TP 10], CAST(NULL AS decimal(18,4)) AS [TP 10], CAST(NULL AS decimal(18,4)) AS [Base Calculo TP 10], CAST(NULL AS decimal(18,4)) AS [Valor TP 10],
+CAST(NULL AS varchar(1)) AS [Tipo TP 11], CAST(NULL AS decimal(18,4)) AS [TP 11], CAST(NULL AS decimal(18,4)) AS [Base Calculo TP 11], CAST(NULL AS decimal(18,4)) AS [Valor TP 11],
+CAST(NULL AS varchar(1)) AS [Tipo TP 12], CAST(NULL AS decimal(18,4)) AS [TP 12], CAST(NULL AS decimal(18,4)) AS [Base Calculo TP 12], CAST(NULL AS decimal(18,4)) AS [Valor TP 12],
+CAST(NULL AS varchar(1)) AS [Tipo TP 13], CAST(NULL AS decimal(18,4)) AS [TP 13], CAST(NULL AS decimal(18,4)) AS [Base Calculo TP 13], CAST(NULL AS decimal(18,4)) AS [Valor TP 13],
+CAST(NULL AS varchar(1)) AS [Tipo TP 14], CAST(NULL AS decimal(18,4)) AS [TP 14], CAST(NULL AS decimal(18,4)) AS [Base Calculo TP 14], CAST(NULL AS decimal(18,4)) AS [Valor TP 14],
+CAST(NULL AS varchar(1)) AS [Tipo TP 15], CAST(NULL AS decimal(18,4)) AS [TP 15], CAST(NULL AS decimal(18,4)) AS [Base Calculo TP 15], CAST(NULL AS decimal(18,4)) AS [Valor TP 15],
+CAST(NULL AS varchar(1)) AS [Tipo TP 16], CAST(NULL AS decimal(18,4)) AS [TP 16], CAST(NULL AS decimal(18,4)) AS [Base Calculo TP 16], CAST(NULL AS decimal(18,4)) AS [Valor TP 16]
+FROM [Livros Fiscais]
+WHERE [Data Movimento] >= @DataInicio AND [Data Movimento] <= @DataFim AND [Loja] = @Loja
+ORDER BY [Data Movimento], [Nº ECF Estabelecimento], [Contador Z Final]
+GO

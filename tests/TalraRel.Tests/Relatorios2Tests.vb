@@ -29,6 +29,7 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Combo] WHERE [codigo] = 9382")
         Ambiente.Consulta("DELETE FROM [Caixa] WHERE [Nº Caixa] = 9332")
+        Ambiente.Consulta("DELETE FROM [Livros Fiscais] WHERE [Nº Serie ECF] LIKE 'TSTI32B%'")
         Ambiente.Consulta("DELETE FROM [CombosVendidos local] WHERE [CodigoCombo] = 9382")
         Ambiente.Consulta("DELETE FROM [CombosVendidosItens Local] WHERE [ComboId] = 9382")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE I32B%'")
@@ -216,5 +217,28 @@ Public Class Relatorios2Tests
         ' only the store-area list's failure on opening: its query orders a UNION by a source column, which the
         ' SQL Server stand-in does not take
         Assert.All(mensagens, Sub(m) Assert.True(m.Contains("Desc_Area") OrElse m.StartsWith("Erro: Cannot find table 0"), m))
+    End Sub
+
+    ' J-054-139 report 67, Mapa Resumo ECF: the store's Z reduction of the day with its grand total,
+    ' gross sale, cancellations, discounts, net sale and its ICMS rate with base and tax
+    <Fact>
+    Public Sub Relatorio67MapaResumoECF()
+        Ambiente.Consulta("INSERT INTO [Livros Fiscais] ([Loja], [Data Movimento], [Nº ECF Estabelecimento], [Nº Serie ECF], [Contador Z Final], [coo final], [tg inicial], [tg final], [Cancelamentos], [Valor Contabil], [Isento], [Aliquota 1], [Base ICMS 1], [Valor ICMS 1]) VALUES (1, '" & Dia & "', '932', 'TSTI32B67', 67, '4567', 1000, '1150', 10, 130, 5, 18, 100, 18)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Mapa_Resumo_ECF)("67",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView1", "Nº ECF", "932")
+                Assert.Single(l)
+                Assert.Equal(67, CInt(Valor(t, "GridView1", l(0), "CRZ")))
+                Assert.Equal(1150D, CDec(Valor(t, "GridView1", l(0), "Totalizador Geral")))
+                Assert.Equal(150D, CDec(Valor(t, "GridView1", l(0), "Venda Bruta")))
+                Assert.Equal(10D, CDec(Valor(t, "GridView1", l(0), "Totalizador de Cancelamentos")))
+                Assert.Equal(10D, CDec(Valor(t, "GridView1", l(0), "Totalizador de Descontos")))
+                Assert.Equal(130D, CDec(Valor(t, "GridView1", l(0), "Venda Líquida")))
+                Assert.Equal(18D, CDec(Valor(t, "GridView1", l(0), "TP 01")))
+                Assert.Equal(100D, CDec(Valor(t, "GridView1", l(0), "Base Calculo TP 01")))
+                Assert.Equal(18D, CDec(Valor(t, "GridView1", l(0), "Valor TP 01")))
+            End Sub)
+        Assert.Empty(mensagens)
     End Sub
 End Class
