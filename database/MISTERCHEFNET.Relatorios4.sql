@@ -140,3 +140,71 @@ FROM [Livros Fiscais]
 WHERE [Data Movimento] >= @DataInicio AND [Data Movimento] <= @DataFim AND [Loja] = @Loja
 ORDER BY [Data Movimento], [Nº ECF Estabelecimento], [Contador Z Final]
 GO
+CREATE PROCEDURE [Proc_Rel_92_ConsumoClientesDetalhado]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Lojas varchar(4000) = NULL,
+@TiposNota varchar(4000) = NULL,
+@CupomFiscal bit = 0
+AS
+-- report 92: each customer's consumption in the till days of the period, from the documents of the chosen stores
+-- (the ECF log): the notes of the chosen types and, with @CupomFiscal, the fiscal receipts; with its value,
+-- value less the discounts, net value, last visit, visits, points, type, phone and district;
+-- @Lojas: the stores separated by commas; @TiposNota: the note types, each after a comma (,1,2)
+SELECT L.[codigo_cliente] AS [CodigoCliente], MAX(C.[Nome Cliente]) AS [NomeCliente],
+SUM(ISNULL(L.[SUBTOTAL DOCUMENTO], L.[Total Documento])) AS [Valor],
+SUM(ISNULL(L.[SUBTOTAL DOCUMENTO], L.[Total Documento]) - ISNULL(L.[DESCONTO SUBTOTAL], 0)) AS [ValorComDesconto],
+SUM(L.[Total Documento]) AS [ValorLiquido], MAX(L.[Data Caixa]) AS [UltimaVisita], COUNT(*) AS [Visitas],
+MAX(C.[Pontos]) AS [Pontos], L.[Loja], MAX(C.[Tipo]) AS [TipoCliente], MAX(C.[Telefone]) AS [Telefone], MAX(C.[Bairro]) AS [Bairro]
+FROM [ECF Log] L LEFT OUTER JOIN [Clientes] C ON C.[Código Cliente] = L.[codigo_cliente] AND C.[Loja] = L.[Loja]
+WHERE L.[codigo_cliente] IS NOT NULL AND L.[Data Caixa] >= @DataInicio AND L.[Data Caixa] <= @DataFim
+AND ISNULL(L.[Cancelado], '0') IN ('0', '', 'N')
+AND CHARINDEX(',' + CAST(L.[Loja] AS varchar(20)) + ',', ',' + REPLACE(@Lojas, ' ', '') + ',') > 0
+AND (CHARINDEX(',' + CAST(L.[TipoNota] AS varchar(20)) + ',', ISNULL(@TiposNota, '') + ',') > 0 OR (@CupomFiscal = 1 AND L.[cupom fiscal] = 1))
+GROUP BY L.[codigo_cliente], L.[Loja]
+ORDER BY MAX(C.[Nome Cliente])
+GO
+CREATE PROCEDURE [TipoNota_Carrega_Grade]
+AS
+-- the note types (code and description), as the report screens list them to choose from
+SELECT [Codigo], [Descricao] FROM [TipoNota] ORDER BY [Codigo]
+GO
+CREATE PROCEDURE [Proc_Rel_92_ConsumoClientesDetalhado_Cupons]
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@CodigoCliente int = NULL,
+@Loja int = NULL,
+@TiposNota varchar(4000) = NULL,
+@CupomFiscal bit = 0
+AS
+-- report 92: the customer's documents of the period in the store (as Proc_Rel_92_ConsumoClientesDetalhado counts them),
+-- each with its kind, number, value, freight, net value and, for a note, its series, number and guid
+SELECT L.[codigo_cliente] AS [CodigoCliente], L.[Data Caixa],
+CASE WHEN L.[cupom fiscal] = 1 THEN 'CUPOM FISCAL' WHEN L.[nf-e] = 1 THEN 'NF-E' WHEN L.[NFCe] = 1 THEN 'NFC-E' WHEN L.[PED] = 1 THEN 'PED' ELSE 'NOTA' END AS [TipoVenda],
+L.[Nº Cupom] AS [NumeroCupom], ISNULL(L.[SUBTOTAL DOCUMENTO], L.[Total Documento]) AS [Valor], L.[Frete], L.[Total Documento] AS [ValorLiquido], L.[Loja],
+L.[Num_Serie_NF] AS [SerieNota], CASE WHEN L.[GuidNfe] IS NOT NULL THEN L.[num_cupom] END AS [NumeroNota], L.[GuidNfe] AS [GuidNFe]
+FROM [ECF Log] L
+WHERE L.[codigo_cliente] = @CodigoCliente AND L.[Loja] = @Loja AND L.[Data Caixa] >= @DataInicio AND L.[Data Caixa] <= @DataFim
+AND ISNULL(L.[Cancelado], '0') IN ('0', '', 'N')
+AND (CHARINDEX(',' + CAST(L.[TipoNota] AS varchar(20)) + ',', ISNULL(@TiposNota, '') + ',') > 0 OR (@CupomFiscal = 1 AND L.[cupom fiscal] = 1))
+ORDER BY L.[Data Caixa], L.[Nº Cupom]
+GO
+CREATE PROCEDURE [Proc_Rel_92_ConsumoClientesDetalhado_Produtos]
+@DataCaixa datetime = NULL,
+@DataVisita datetime = NULL,
+@CodigoCliente int = NULL,
+@Loja int = NULL,
+@Cupom int = NULL,
+@NumeroNota varchar(100) = NULL,
+@GuidNFe varchar(50) = NULL
+AS
+-- report 92: the products of one of the customer's documents: the receipt's sales of that till day in the store
+-- (a note's by its guid), with quantity, value, discount and net value
+SELECT P.[Código Produto], P.[Nome Produto], SUM(P.[Quantidade]) AS [Quantidade], SUM(P.[Quantidade] * P.[Preço]) AS [Valor],
+SUM(ISNULL(P.[DESCONTO], 0)) AS [Desconto], SUM(P.[Quantidade] * P.[Preço]) - SUM(ISNULL(P.[DESCONTO], 0)) AS [Valor Liquido]
+FROM [Produto] P
+WHERE ISNULL(P.[Composição], 0) = 0 AND P.[Loja] = @Loja AND P.[Data Caixa] >= @DataCaixa AND P.[Data Caixa] < DATEADD(day, 1, @DataCaixa)
+AND ((@GuidNFe IS NULL AND P.[Nº Cupom] = @Cupom) OR (@GuidNFe IS NOT NULL AND P.[GuidNfe] = @GuidNFe))
+GROUP BY P.[Código Produto], P.[Nome Produto]
+ORDER BY P.[Nome Produto]
+GO

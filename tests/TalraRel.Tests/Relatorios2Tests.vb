@@ -19,6 +19,7 @@ Public Class Relatorios2Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Licenca_Multilojas = False
+        FuncoesDados.Licenca_NFe = False
         Licenca_Office = False
         Limpa()
     End Sub
@@ -30,6 +31,8 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Combo] WHERE [codigo] = 9382")
         Ambiente.Consulta("DELETE FROM [Caixa] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Livros Fiscais] WHERE [Nº Serie ECF] LIKE 'TSTI32B%'")
+        Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Código Cliente] = 993292")
+        Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [codigo_cliente] = 993292")
         Ambiente.Consulta("DELETE FROM [CombosVendidos local] WHERE [CodigoCombo] = 9382")
         Ambiente.Consulta("DELETE FROM [CombosVendidosItens Local] WHERE [ComboId] = 9382")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE I32B%'")
@@ -238,6 +241,29 @@ Public Class Relatorios2Tests
                 Assert.Equal(18D, CDec(Valor(t, "GridView1", l(0), "TP 01")))
                 Assert.Equal(100D, CDec(Valor(t, "GridView1", l(0), "Base Calculo TP 01")))
                 Assert.Equal(18D, CDec(Valor(t, "GridView1", l(0), "Valor TP 01")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-138 report 92, Consumo de Clientes Detalhado: a customer's fiscal receipts of the period,
+    ' their value, value less the discount, net value, visits and last visit; not a receipt of another day
+    <Fact>
+    Public Sub Relatorio92ConsumoDetalhado()
+        FuncoesDados.Licenca_NFe = True
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone]) VALUES (993292, 1, 'TESTE I32B CLIENTE', '1199990000')")
+        For Each cupom In {"93291, '" & Dia & "', 30, 5, 25", "93292, '" & Dia & "', 20, 0, 20", "93293, '2026-11-04', 50, 0, 50"}
+            Ambiente.Consulta("INSERT INTO [ECF Log] ([Nº Cupom], [Data Caixa], [SUBTOTAL DOCUMENTO], [DESCONTO SUBTOTAL], [Total Documento], [codigo_cliente], [Loja], [cupom fiscal]) VALUES (" & cupom & ", 993292, 1, 1)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Consumo_Clientes_Detalhado)("92",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView1", "CodigoCliente", "993292")
+                Assert.Single(l)
+                Assert.Equal("TESTE I32B CLIENTE", CStr(Valor(t, "GridView1", l(0), "NomeCliente")))
+                Assert.Equal(50D, CDec(Valor(t, "GridView1", l(0), "Valor")))
+                Assert.Equal(45D, CDec(Valor(t, "GridView1", l(0), "ValorComDesconto")))
+                Assert.Equal(45D, CDec(Valor(t, "GridView1", l(0), "ValorLiquido")))
+                Assert.Equal(2, CInt(Valor(t, "GridView1", l(0), "Visitas")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
