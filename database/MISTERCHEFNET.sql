@@ -438,7 +438,15 @@ CREATE TABLE [Caixa] (
 [RG] varchar(20) NULL,
 [GuidNfe] varchar(50) NULL,
 [Código Cliente] int NULL,
-[Loja Cliente] varchar(100) NULL
+[Loja Cliente] varchar(100) NULL,
+[NFCe] bit NULL DEFAULT 0,
+[GuidVenda] varchar(50) NULL,
+[ChaveCFe] varchar(255) NULL,
+[SAT] bit NULL DEFAULT 0,
+[CodigoExterno] varchar(100) NULL,
+[PagoOnline] bit NULL DEFAULT 0,
+[CodigoIntegracao] int NULL,
+[nome_cliente_balcao] varchar(100) NULL
 )
 GO
 CREATE TABLE [Caixa Local] (
@@ -740,7 +748,6 @@ CREATE TABLE [Clientes] (
 [CPF] varchar(20) NULL,
 [Texto Sugestão] varchar(255) NULL,
 [Nome Empresa] varchar(100) NULL,
-[Automatico] bit NULL DEFAULT 0,
 [Licença] varchar(100) NULL,
 [CGC] varchar(100) NULL,
 [Taxa de Entrega] decimal(18,4) NULL,
@@ -755,7 +762,6 @@ CREATE TABLE [Clientes] (
 [Atendimento Revenda Código] int NULL,
 [Contato] varchar(100) NULL,
 [IBGE UF] varchar(2) NULL,
-[StatusNFCe] int NULL,
 [CPFConsumidor] varchar(20) NULL,
 [ChaveCFe] varchar(255) NULL,
 [SAT] varchar(100) NULL,
@@ -2210,7 +2216,15 @@ CREATE TABLE [Contas Canceladas] (
 [Valor] decimal(18,4) NULL,
 [Período] varchar(100) NULL,
 [Nº Caixa] int NULL,
-[Automatico] bit NULL
+[Automatico] bit NULL,
+[Setor] varchar(100) NULL,
+[COO] int NULL,
+[nome_cliente_balcao] varchar(100) NULL,
+[GuidVenda] varchar(50) NULL,
+[GuidNFe] varchar(50) NULL,
+[ChaveCfe] varchar(255) NULL,
+[ChaveCFeCancelamento] varchar(255) NULL,
+[SAT] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Contas Canceladas Local] (
@@ -2802,7 +2816,10 @@ CREATE TABLE [ECF Log] (
 [Nº Cupom] int NULL,
 [Data Caixa] datetime NULL,
 [Loja] int NULL,
-[Protocolo_NFe] varchar(100) NULL
+[Protocolo_NFe] varchar(100) NULL,
+[MotivoRejeicaoNFCe] varchar(255) NULL,
+[ProtocoloSefaz] varchar(100) NULL,
+[statusnfce] int NULL
 )
 GO
 CREATE TABLE [ECF Log Local] (

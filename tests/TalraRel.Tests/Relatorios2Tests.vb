@@ -25,8 +25,8 @@ Public Class Relatorios2Tests
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Nome Produto] LIKE 'TESTE I32B%'")
-        Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE I32B%'")
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Nome Produto] LIKE 'TESTE REL2%'")
+        Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Combo] WHERE [codigo] = 9382")
         Ambiente.Consulta("DELETE FROM [Caixa] WHERE [Nº Caixa] = 9332")
@@ -35,9 +35,9 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [codigo_cliente] = 993292")
         Ambiente.Consulta("DELETE FROM [CombosVendidos local] WHERE [CodigoCombo] = 9382")
         Ambiente.Consulta("DELETE FROM [CombosVendidosItens Local] WHERE [ComboId] = 9382")
-        Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE I32B%'")
-        Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I32B%'")
-        Ambiente.Consulta("DELETE FROM [SetoresVenda] WHERE [Setor] LIKE 'TESTE I32B%'")
+        Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE REL2%'")
+        Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE REL2%'")
+        Ambiente.Consulta("DELETE FROM [SetoresVenda] WHERE [Setor] LIKE 'TESTE REL2%'")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -78,15 +78,15 @@ Public Class Relatorios2Tests
     ' with its price, value and taxes; not a deleted one
     <Fact>
     Public Sub Relatorio20PedidosEntregues()
-        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade Compra], [Preço]) VALUES (993220, 1, 'TESTE I32B FARINHA', 'KG', 9)")
-        Ambiente.Consulta("INSERT INTO [Pedidos Compras Entregues] ([CÓDIGO PRODUTO], [Loja], [Fornecedor], [Deletado], [Data Entrega], [Nº Pedido], [NF], [Quantidade Entregue], [Preço], [Valor], [CFOP], [Alíquota ICMS], [Valor Frete]) VALUES (993220, 1, 'TESTE I32B MOINHO', 0, '" & Dia & "', 993220, '5501', 10, 4, 40, '1102', 18, 2.5)")
-        Ambiente.Consulta("INSERT INTO [Pedidos Compras Entregues] ([CÓDIGO PRODUTO], [Loja], [Fornecedor], [Deletado], [Data Entrega], [Nº Pedido], [NF], [Quantidade Entregue], [Preço], [Valor]) VALUES (993220, 1, 'TESTE I32B MOINHO', 1, '" & Dia & "', 993221, '5502', 3, 4, 12)")
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade Compra], [Preço]) VALUES (993220, 1, 'TESTE REL2 FARINHA', 'KG', 9)")
+        Ambiente.Consulta("INSERT INTO [Pedidos Compras Entregues] ([CÓDIGO PRODUTO], [Loja], [Fornecedor], [Deletado], [Data Entrega], [Nº Pedido], [NF], [Quantidade Entregue], [Preço], [Valor], [CFOP], [Alíquota ICMS], [Valor Frete]) VALUES (993220, 1, 'TESTE REL2 MOINHO', 0, '" & Dia & "', 993220, '5501', 10, 4, 40, '1102', 18, 2.5)")
+        Ambiente.Consulta("INSERT INTO [Pedidos Compras Entregues] ([CÓDIGO PRODUTO], [Loja], [Fornecedor], [Deletado], [Data Entrega], [Nº Pedido], [NF], [Quantidade Entregue], [Preço], [Valor]) VALUES (993220, 1, 'TESTE REL2 MOINHO', 1, '" & Dia & "', 993221, '5502', 3, 4, 12)")
         Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasProdutosPedidoEntregue)("20",
             Sub(t)
                 Filtra(t, CDate(Dia), CDate(Dia))
-                Dim l = Linhas(t, "GridView2", "Fornecedor", "TESTE I32B MOINHO")
+                Dim l = Linhas(t, "GridView2", "Fornecedor", "TESTE REL2 MOINHO")
                 Assert.Single(l)
-                Assert.Equal("TESTE I32B FARINHA", CStr(Valor(t, "GridView2", l(0), "Nome Produto")))
+                Assert.Equal("TESTE REL2 FARINHA", CStr(Valor(t, "GridView2", l(0), "Nome Produto")))
                 Assert.Equal("5501", CStr(Valor(t, "GridView2", l(0), "NF")))
                 Assert.Equal(4D, CDec(Valor(t, "GridView2", l(0), "Preço")))
                 Assert.Equal(40D, CDec(Valor(t, "GridView2", l(0), "Valor")))
@@ -100,14 +100,14 @@ Public Class Relatorios2Tests
     ' the chosen subgroups; not a sale out of happy hour
     <Fact>
     Public Sub Relatorio84HappyHourPorHora()
-        Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Descrição], [Grupo], [Loja]) VALUES ('TESTE I32B CHOPES', 'SUBGRUPO', 1)")
+        Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Descrição], [Grupo], [Loja]) VALUES ('TESTE REL2 CHOPES', 'SUBGRUPO', 1)")
         For Each venda In {"2, 18, '1'", "1, 19, '1'", "5, 18, NULL"}
-            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Subgrupo], [Loja], [Data Caixa], [Data Venda], [Composição], [Preço], [Quantidade], [Hora], [ProdutoHappyHour]) VALUES (993284, 'TESTE I32B CHOPE', 'TESTE I32B CHOPES', 1, '" & Dia & "', '" & Dia & "', 0, 8, " & venda & ")")
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Subgrupo], [Loja], [Data Caixa], [Data Venda], [Composição], [Preço], [Quantidade], [Hora], [ProdutoHappyHour]) VALUES (993284, 'TESTE REL2 CHOPE', 'TESTE REL2 CHOPES', 1, '" & Dia & "', '" & Dia & "', 0, 8, " & venda & ")")
         Next
         Dim mensagens = AbreRelatorio(Of FRM_Relatorio_ProdutoHappyHour_Por_Hora)("84",
             Sub(t)
                 Filtra(t, CDate(Dia), CDate(Dia), "btnFiltrar")
-                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE I32B CHOPE")
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL2 CHOPE")
                 Assert.Single(l)
                 Assert.Equal(2D, CDec(Valor(t, "GridView2", l(0), "18")))
                 Assert.Equal(1D, CDec(Valor(t, "GridView2", l(0), "19")))
@@ -120,20 +120,20 @@ Public Class Relatorios2Tests
     ' checked sectors; not those of a sector unchecked on the screen
     <Fact>
     Public Sub Relatorio83VendasPorSetor()
-        For Each setor In {"TESTE I32B BAR", "TESTE I32B SALAO"}
+        For Each setor In {"TESTE REL2 BAR", "TESTE REL2 SALAO"}
             Ambiente.Consulta("INSERT INTO [SetoresVenda] ([CorTela], [Setor], [IDTIPOTELA], [Ativo], [Tela], [DataCriacao], [DataModificacao]) VALUES ('0;0;0', '" & setor & "', 1, 1, 'BALCAO', '" & Dia & "', '" & Dia & "')")
         Next
-        For Each venda In {"'TESTE I32B BAR', 2", "'TESTE I32B BAR', 1", "'TESTE I32B SALAO', 4"}
-            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Grupo], [Loja], [Data Caixa], [Composição], [Preço], [Setor], [Quantidade]) VALUES (993283, 'TESTE I32B CAIPIRINHA', 'BEBIDAS', 1, '" & Dia & "', 0, 12, " & venda & ")")
+        For Each venda In {"'TESTE REL2 BAR', 2", "'TESTE REL2 BAR', 1", "'TESTE REL2 SALAO', 4"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Grupo], [Loja], [Data Caixa], [Composição], [Preço], [Setor], [Quantidade]) VALUES (993283, 'TESTE REL2 CAIPIRINHA', 'BEBIDAS', 1, '" & Dia & "', 0, 12, " & venda & ")")
         Next
         Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutosVendidosPorSetor)("83",
             Sub(t)
                 Dim setores = CType(Tela.Membro(t, "GridView1"), GridView)
-                setores.SetRowCellValue(Linhas(t, "GridView1", "Setor", "TESTE I32B SALAO").Single(), "Marcar", False)
+                setores.SetRowCellValue(Linhas(t, "GridView1", "Setor", "TESTE REL2 SALAO").Single(), "Marcar", False)
                 Filtra(t, CDate(Dia), CDate(Dia))
-                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE I32B CAIPIRINHA")
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL2 CAIPIRINHA")
                 Assert.Single(l)
-                Assert.Equal("TESTE I32B BAR", CStr(Valor(t, "GridView2", l(0), "Setor")))
+                Assert.Equal("TESTE REL2 BAR", CStr(Valor(t, "GridView2", l(0), "Setor")))
                 Assert.Equal(3D, CDec(Valor(t, "GridView2", l(0), "Total")))
             End Sub)
         Assert.Empty(mensagens)
@@ -148,10 +148,10 @@ Public Class Relatorios2Tests
     ' tax situation, CFOP, CST and rate, with their total, ICMS base and tax; not a receipt of another kind
     <Fact>
     Public Sub Relatorio87RegistroAnalitico()
-        VendaNoCaixa("993287, 'TESTE I32B PRATO', 2, 10, 'T', 18, '5102', '000', 1")
-        VendaNoCaixa("993288, 'TESTE I32B SALADA', 1, 10, 'T', 18, '5102', '000', 1")
-        VendaNoCaixa("993289, 'TESTE I32B REFRI', 3, 5, 'F', 0, '5405', '060', 1")
-        VendaNoCaixa("993287, 'TESTE I32B PRATO', 4, 10, 'T', 18, '5102', '000', 0")
+        VendaNoCaixa("993287, 'TESTE REL2 PRATO', 2, 10, 'T', 18, '5102', '000', 1")
+        VendaNoCaixa("993288, 'TESTE REL2 SALADA', 1, 10, 'T', 18, '5102', '000', 1")
+        VendaNoCaixa("993289, 'TESTE REL2 REFRI', 3, 5, 'F', 0, '5405', '060', 1")
+        VendaNoCaixa("993287, 'TESTE REL2 PRATO', 4, 10, 'T', 18, '5102', '000', 0")
         Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Registro_Analitico_Movimento_Diario)("87",
             Sub(t)
                 CType(Tela.Membro(t, "chkCaixa"), DevExpress.XtraEditors.CheckEdit).Checked = True
@@ -173,7 +173,7 @@ Public Class Relatorios2Tests
     ' at what price and discount; not one sold on another day
     <Fact>
     Public Sub Relatorio82CombosVendidos()
-        Ambiente.Consulta("INSERT INTO [Combo] ([codigo], [CodigoLoja], [Descricao], [ValorDesconto]) VALUES (9382, 1, 'TESTE I32B COMBO', 3)")
+        Ambiente.Consulta("INSERT INTO [Combo] ([codigo], [CodigoLoja], [Descricao], [ValorDesconto]) VALUES (9382, 1, 'TESTE REL2 COMBO', 3)")
         For Each venda In {"1, '" & Dia & " 20:15'", "2, '" & Dia & " 21:40'", "3, '2026-11-04 12:00'"}
             Dim id = "11111111-2222-3333-4444-55555555938" & venda.Substring(0, 1)
             Ambiente.Consulta("INSERT INTO [CombosVendidos local] ([ID], [NumLoja], [CodigoCombo], [ValorDesconto], [DataVenda]) VALUES ('" & id & "', 1, 9382, 3, " & venda.Substring(3) & ")")
@@ -182,7 +182,7 @@ Public Class Relatorios2Tests
         Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Combos_Vendidos)("82",
             Sub(t)
                 Filtra(t, CDate(Dia), CDate(Dia))
-                Dim l = Linhas(t, "GridView2", "Descricao", "TESTE I32B COMBO")
+                Dim l = Linhas(t, "GridView2", "Descricao", "TESTE REL2 COMBO")
                 Assert.Single(l)
                 Assert.Equal(2, CInt(Valor(t, "GridView2", l(0), "QtdCombosVendidos")))
                 Assert.Equal(20D, CDec(Valor(t, "GridView2", l(0), "ValorCombo")))
@@ -197,7 +197,7 @@ Public Class Relatorios2Tests
     <Fact>
     Public Sub Relatorio81VendaSintetica()
         Const Dia81 As String = "2026-10-23"
-        For Each venda In {"'TESTE I32B SUCO', 'TESTE I32B SUCOS', 2, 5", "'TESTE I32B SUCO', 'TESTE I32B SUCOS', 1, 5", "'TESTE I32B BOLO', 'TESTE I32B DOCES', 1, 5"}
+        For Each venda In {"'TESTE REL2 SUCO', 'TESTE REL2 SUCOS', 2, 5", "'TESTE REL2 SUCO', 'TESTE REL2 SUCOS', 1, 5", "'TESTE REL2 BOLO', 'TESTE REL2 DOCES', 1, 5"}
             Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Subgrupo], [Quantidade], [Preço], [Loja], [Nº Caixa], [Data Caixa], [Composição]) VALUES (993281, " & venda & ", 1, 9332, '" & Dia81 & "', 0)")
         Next
         For Each movimento In {"93281, 30, 0", "93282, 20, 0", "93283, -10, 1"}
@@ -206,7 +206,7 @@ Public Class Relatorios2Tests
         Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Venda_Sintetica)("81",
             Sub(t)
                 Filtra(t, CDate(Dia81), CDate(Dia81))
-                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE I32B SUCO")
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL2 SUCO")
                 Assert.Single(l)
                 Assert.Equal(3D, CDec(Valor(t, "GridView2", l(0), "QTDEVENDAPRODUTO")))
                 Assert.Equal(5D, CDec(Valor(t, "GridView2", l(0), "PRECOPRODUTO")))
@@ -250,7 +250,7 @@ Public Class Relatorios2Tests
     <Fact>
     Public Sub Relatorio92ConsumoDetalhado()
         FuncoesDados.Licenca_NFe = True
-        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone]) VALUES (993292, 1, 'TESTE I32B CLIENTE', '1199990000')")
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone]) VALUES (993292, 1, 'TESTE REL2 CLIENTE', '1199990000')")
         For Each cupom In {"93291, '" & Dia & "', 30, 5, 25", "93292, '" & Dia & "', 20, 0, 20", "93293, '2026-11-04', 50, 0, 50"}
             Ambiente.Consulta("INSERT INTO [ECF Log] ([Nº Cupom], [Data Caixa], [SUBTOTAL DOCUMENTO], [DESCONTO SUBTOTAL], [Total Documento], [codigo_cliente], [Loja], [cupom fiscal]) VALUES (" & cupom & ", 993292, 1, 1)")
         Next
@@ -259,12 +259,56 @@ Public Class Relatorios2Tests
                 Filtra(t, CDate(Dia), CDate(Dia))
                 Dim l = Linhas(t, "GridView1", "CodigoCliente", "993292")
                 Assert.Single(l)
-                Assert.Equal("TESTE I32B CLIENTE", CStr(Valor(t, "GridView1", l(0), "NomeCliente")))
+                Assert.Equal("TESTE REL2 CLIENTE", CStr(Valor(t, "GridView1", l(0), "NomeCliente")))
                 Assert.Equal(50D, CDec(Valor(t, "GridView1", l(0), "Valor")))
                 Assert.Equal(45D, CDec(Valor(t, "GridView1", l(0), "ValorComDesconto")))
                 Assert.Equal(45D, CDec(Valor(t, "GridView1", l(0), "ValorLiquido")))
                 Assert.Equal(2, CInt(Valor(t, "GridView1", l(0), "Visitas")))
             End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-139 report 65, Listagem de Cupons: a double click on a receipt of the list opens the
+    ' closed tills' receipts window on it, with its total and customer
+    <Fact>
+    Public Sub Relatorio65DuploCliqueMostraOCupom()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente]) VALUES (993292, 1, 'TESTE REL2 CLIENTE')")
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Período], [COO], [Valor Total], [Sangria], [Repique], [Código Cliente], [Loja Cliente]) VALUES (1, '" & Dia & "', 9332, 93265, 'NOITE', 4365, 42, 0, 0, 993292, '1')")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Nº Caixa], [Nº Cupom], [Período], [Data Caixa], [Composição]) VALUES (993265, 'TESTE REL2 CAFE', 6, 7, 1, 9332, 93265, 'NOITE', '" & Dia & "', 0)")
+        Dim cupons As New List(Of String)
+        Dim totais As New List(Of Decimal)
+        Dim clientes As New List(Of String)
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Cupom_ECF_NFD)("65",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                vista.FocusedRowHandle = Linhas(t, "GridView1", "Nº Cupom", "93265").Single()
+                Using relogio As New Timer With {.Interval = 150}
+                    AddHandler relogio.Tick, Sub()
+                                                 Dim janela = Application.OpenForms.OfType(Of FRM_Visualiza_Cupons)().FirstOrDefault(Function(f) f.Visible AndAlso CBool(GetType(Form).GetField("shown_raised", Tela.Flags).GetValue(f)))
+                                                 If janela Is Nothing Then Return
+                                                 relogio.Stop()
+                                                 Try
+                                                     Dim recibos = CType(Tela.Membro(janela, "GridView2"), GridView)
+                                                     For i = 0 To recibos.DataRowCount - 1
+                                                         cupons.Add(Convert.ToString(recibos.GetRowCellValue(i, "Nº Cupom")))
+                                                         totais.Add(CDec(recibos.GetRowCellValue(i, "Total")))
+                                                         clientes.Add(Convert.ToString(recibos.GetRowCellValue(i, "Nome Cliente")))
+                                                     Next
+                                                 Finally
+                                                     janela.Close()
+                                                 End Try
+                                             End Sub
+                    relogio.Start()
+                    ' the double click of the grid, as the mouse gives it
+                    Dim grade = GetType(GridView).GetField("grid", Tela.Flags).GetValue(vista)
+                    GetType(Control).GetMethod("OnDoubleClick", Tela.Flags).Invoke(grade, {EventArgs.Empty})
+                End Using
+            End Sub)
+        Assert.True(cupons.Count = 1, String.Join(" / ", mensagens))
+        Assert.Equal({"93265"}, cupons)
+        Assert.Equal({42D}, totais)
+        Assert.Equal({"TESTE REL2 CLIENTE"}, clientes)
         Assert.Empty(mensagens)
     End Sub
 End Class
