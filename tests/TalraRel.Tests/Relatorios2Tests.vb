@@ -33,6 +33,8 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Livros Fiscais] WHERE [Nº Serie ECF] LIKE 'TSTI32B%'")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Código Cliente] = 993292")
         Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [codigo_cliente] = 993292")
+        Ambiente.Consulta("DELETE FROM [Contas Reimpressas] WHERE [Operador] LIKE 'TESTE REL2%'")
+        Ambiente.Consulta("DELETE FROM [Contas Canceladas] WHERE [Operador] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [CombosVendidos local] WHERE [CodigoCombo] = 9382")
         Ambiente.Consulta("DELETE FROM [CombosVendidosItens Local] WHERE [ComboId] = 9382")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE REL2%'")
@@ -309,6 +311,99 @@ Public Class Relatorios2Tests
         Assert.Equal({"93265"}, cupons)
         Assert.Equal({42D}, totais)
         Assert.Equal({"TESTE REL2 CLIENTE"}, clientes)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-136 report 32, Sangrias: the day's cash drops of the store with their creditor and value;
+    ' not a receipt of the same till
+    <Fact>
+    Public Sub Relatorio32Sangrias()
+        For Each movimento In {"93232, -40, 1, 'TESTE REL2 FORNECEDOR'", "93233, 25, 0, NULL"}
+            Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Valor Total], [Sangria], [Credor], [Repique]) VALUES (1, '" & Dia & "', 9332, " & movimento & ", 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Sangrias)("32",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Assert.Empty(Linhas(t, "GridView2", "Nº Cupom", "93233"))
+                Dim l = Linhas(t, "GridView2", "Nº Cupom", "93232")
+                Assert.Single(l)
+                Assert.Equal("TESTE REL2 FORNECEDOR", CStr(Valor(t, "GridView2", l(0), "Credor")))
+                Assert.Equal(-40D, CDec(Valor(t, "GridView2", l(0), "Valor Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-136 report 38, Pedidos Reimpressos: a bill printed again in the period, by whom and when
+    <Fact>
+    Public Sub Relatorio38PedidosReimpressos()
+        Ambiente.Consulta("INSERT INTO [Contas Reimpressas] ([Data Caixa], [Período], [Operador], [Data/Hora Reimpressão], [Nº Cupom], [Valor], [Código Loja]) VALUES ('" & Dia & "', 'NOITE', 'TESTE REL2 CAIXA', '" & Dia & " 21:30', 93238, 77, 1)")
+        Ambiente.Consulta("INSERT INTO [Contas Reimpressas] ([Data Caixa], [Período], [Operador], [Data/Hora Reimpressão], [Nº Cupom], [Valor], [Código Loja]) VALUES ('2026-11-04', 'NOITE', 'TESTE REL2 CAIXA', '2026-11-04 21:30', 93239, 10, 1)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Reimpressao_Pedidos)("38",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView1", "Operador", "TESTE REL2 CAIXA")
+                Assert.Single(l)
+                Assert.Equal(93238, CInt(Valor(t, "GridView1", l(0), "Nº Cupom")))
+                Assert.Equal(77D, CDec(Valor(t, "GridView1", l(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-136 report 39, Contas Canceladas: a bill cancelled in the period with its reason, value
+    ' and customer
+    <Fact>
+    Public Sub Relatorio39ContasCanceladas()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone]) VALUES (993292, 1, 'TESTE REL2 CLIENTE', '1199990000')")
+        Ambiente.Consulta("INSERT INTO [Contas Canceladas] ([Data Caixa], [Período], [Nº Caixa], [Operador], [Nº Cupom], [Motivo], [Data/Hora Cancelamento], [Mesa], [Valor], [Loja], [Código Cliente], [Loja Cliente], [Automatico]) VALUES ('" & Dia & "', 'NOITE', 9332, 'TESTE REL2 CAIXA', 93239, 'TESTE REL2 DESISTIU', '" & Dia & " 22:00', 7, 64, 1, 993292, '1', 0)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Contas_Canceladas)("39",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Motivo", "TESTE REL2 DESISTIU")
+                Assert.Single(l)
+                Assert.Equal(64D, CDec(Valor(t, "GridView2", l(0), "Valor")))
+                Assert.Equal("TESTE REL2 CLIENTE", CStr(Valor(t, "GridView2", l(0), "Nome Cliente")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-137 report 54, Produtos por Atendente: what each attendant sold in the period, not the
+    ' parts of a composed product
+    <Fact>
+    Public Sub Relatorio54ProdutosPorAtendente()
+        For Each venda In {"'TESTE REL2 ANA', 2, 0", "'TESTE REL2 ANA', 1, 0", "'TESTE REL2 ANA', 5, 1"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Operador Venda], [Quantidade], [Composição], [Preço], [Loja], [Data Caixa], [Unidade]) VALUES (993254, 'TESTE REL2 PASTEL', " & venda & ", 6, 1, '" & Dia & "', 'UN')")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Produtos_Atendente)("54",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL2 PASTEL")
+                Assert.Single(l)
+                Assert.Equal("TESTE REL2 ANA", CStr(Valor(t, "GridView2", l(0), "Operador Venda")))
+                Assert.Equal(3D, CDec(Valor(t, "GridView2", l(0), "Quantidade")))
+                Assert.Equal(18D, CDec(Valor(t, "GridView2", l(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-124 report 12, CMV: a product's sales of the period at the cost of the sale, its cost
+    ' share and contribution margin
+    <Fact>
+    Public Sub Relatorio12CMV()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Preço Compra], [Dividido por]) VALUES (993212, 1, 'TESTE REL2 PRATO', 3, 1)")
+        For Each quantidade In {"2", "2"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Preço Compra], [Dividido por], [Loja], [Data Caixa], [Composição]) VALUES (993212, 'TESTE REL2 PRATO', " & quantidade & ", 10, 4, 1, 1, '" & Dia & "', 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutosCMV)("12",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL2 PRATO")
+                Assert.Single(l)
+                Assert.Equal(4D, CDec(Valor(t, "GridView2", l(0), "Qtde Venda")))
+                Assert.Equal(4D, CDec(Valor(t, "GridView2", l(0), "CMV")))
+                Assert.Equal(40D, Math.Round(CDec(Valor(t, "GridView2", l(0), "% CMV")), 2))
+                Assert.Equal(40D, CDec(Valor(t, "GridView2", l(0), "Total Vendas")))
+                Assert.Equal(24D, CDec(Valor(t, "GridView2", l(0), "Total Margem")))
+            End Sub)
         Assert.Empty(mensagens)
     End Sub
 End Class
