@@ -35,6 +35,7 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [codigo_cliente] = 993292")
         Ambiente.Consulta("DELETE FROM [Contas Reimpressas] WHERE [Operador] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [Contas Canceladas] WHERE [Operador] LIKE 'TESTE REL2%'")
+        Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [CombosVendidos local] WHERE [CodigoCombo] = 9382")
         Ambiente.Consulta("DELETE FROM [CombosVendidosItens Local] WHERE [ComboId] = 9382")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE REL2%'")
@@ -403,6 +404,57 @@ Public Class Relatorios2Tests
                 Assert.Equal(40D, Math.Round(CDec(Valor(t, "GridView2", l(0), "% CMV")), 2))
                 Assert.Equal(40D, CDec(Valor(t, "GridView2", l(0), "Total Vendas")))
                 Assert.Equal(24D, CDec(Valor(t, "GridView2", l(0), "Total Margem")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-134 report 21, Contas a Pagar: the bills due in the period with their creditor and value;
+    ' not a deleted one
+    <Fact>
+    Public Sub Relatorio21ContasAPagar()
+        For Each conta In {"93221, 150, 0", "93222, 80, 1"}
+            Ambiente.Consulta("INSERT INTO [Contas a Pagar] ([N Controle], [Valor], [Deletado], [Loja], [Credor], [Plano de Contas], [Data Vencimento], [Pagamento]) VALUES (" & conta & ", 1, 'TESTE REL2 CREDOR', 'TESTE REL2 ALUGUEL', '" & Dia & "', 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioContasaPagar)("21",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Credor", "TESTE REL2 CREDOR")
+                Assert.Single(l)
+                Assert.Equal(150D, CDec(Valor(t, "GridView2", l(0), "Valor")))
+                Assert.Equal("TESTE REL2 ALUGUEL", CStr(Valor(t, "GridView2", l(0), "Plano de Contas")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-134 report 23, Estoque Geral: a product of the store with its stock and the stock's value
+    ' at its purchase price
+    <Fact>
+    Public Sub Relatorio23EstoqueGeral()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Grupo], [Subgrupo], [Quantidade Estoque], [Preço Compra], [Dividido por]) VALUES (993223, 1, 'TESTE REL2 ARROZ', 'INSUMOS', 'GRAOS', 4, 2.5, 1)")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioEstoqueGeral)("23",
+            Sub(t)
+                CType(Tela.Membro(t, "btFiltrar"), Control).GetType().GetMethod("PerformClick").Invoke(Tela.Membro(t, "btFiltrar"), Nothing)
+                Application.DoEvents()
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL2 ARROZ")
+                Assert.Single(l)
+                Assert.Equal(4D, CDec(Valor(t, "GridView2", l(0), "Quantidade Estoque")))
+                Assert.Equal(10D, CDec(Valor(t, "GridView2", l(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-134 report 25, Produtos Compostos e Processados: the store's composed products, not a
+    ' plain one
+    <Fact>
+    Public Sub Relatorio25ProdutosCompostos()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Produto Composto], [Processado], [Preço Venda]) VALUES (993225, 1, 'TESTE REL2 MOLHO', 1, 1, 9)")
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Produto Composto], [Processado], [Preço Venda]) VALUES (993226, 1, 'TESTE REL2 TOMATE', 0, 0, 2)")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComposicoes)("25",
+            Sub(t)
+                CType(Tela.Membro(t, "btFiltrar"), Control).GetType().GetMethod("PerformClick").Invoke(Tela.Membro(t, "btFiltrar"), Nothing)
+                Application.DoEvents()
+                Assert.Single(Linhas(t, "GridView1", "Nome Produto", "TESTE REL2 MOLHO"))
+                Assert.Empty(Linhas(t, "GridView1", "Nome Produto", "TESTE REL2 TOMATE"))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
