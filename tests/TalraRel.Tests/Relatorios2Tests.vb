@@ -36,6 +36,9 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Contas Reimpressas] WHERE [Operador] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [Contas Canceladas] WHERE [Operador] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] LIKE 'TESTE REL2%'")
+        Ambiente.Consulta("DELETE FROM [Inventario] WHERE [Operador] LIKE 'TESTE REL2%'")
+        Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Operador] LIKE 'TESTE REL2%'")
+        Ambiente.Consulta("DELETE FROM [Fechamentos Recebidos] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [CombosVendidos local] WHERE [CodigoCombo] = 9382")
         Ambiente.Consulta("DELETE FROM [CombosVendidosItens Local] WHERE [ComboId] = 9382")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE REL2%'")
@@ -455,6 +458,61 @@ Public Class Relatorios2Tests
                 Application.DoEvents()
                 Assert.Single(Linhas(t, "GridView1", "Nome Produto", "TESTE REL2 MOLHO"))
                 Assert.Empty(Linhas(t, "GridView1", "Nome Produto", "TESTE REL2 TOMATE"))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-134 report 41, Listagem de Inventário: a stock count of the period with what was counted,
+    ' the stock and the difference; not a count of another day
+    <Fact>
+    Public Sub Relatorio41Inventario()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade]) VALUES (993241, 1, 'TESTE REL2 FEIJAO', 'KG')")
+        For Each contagem In {"'" & Dia & "', 9, 10, '-1'", "'2026-11-04', 8, 9, '-1'"}
+            Ambiente.Consulta("INSERT INTO [Inventario] ([Loja], [Código Inventario], [Operador], [Data], [Código Produto], [Código Estoque], [Inventário], [Estoque], [Diferença], [Valor]) VALUES (1, 9341, 'TESTE REL2 ESTOQUISTA', " & contagem.Split(","c)(0) & ", 993241, 0, " & String.Join(",", contagem.Split(","c).Skip(1)) & ", 4)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Inventario)("41",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL2 FEIJAO")
+                Assert.Single(l)
+                Assert.Equal("9", CStr(Valor(t, "GridView2", l(0), "Inventário")))
+                Assert.Equal(10D, CDec(Valor(t, "GridView2", l(0), "Estoque")))
+                Assert.Equal("-1", CStr(Valor(t, "GridView2", l(0), "Diferença")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-134 report 43, Transferência entre Estoques: the product moved between the store's stock
+    ' rooms in the period, summed; not a movement that is no transfer
+    <Fact>
+    Public Sub Relatorio43TransferenciaEntreEstoques()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade]) VALUES (993243, 1, 'TESTE REL2 OLEO', 'LT')")
+        For Each movimento In {"2, 16, 1", "3, 24, 1", "5, 40, 0"}
+            Ambiente.Consulta("INSERT INTO [Transferencia Estoques] ([Código Produto], [Loja], [Data], [Código Estoque Origem], [Código Estoque Destino], [Operador], [Código Transferencia], [Preço], [Quantidade], [Valor], [Transferência]) VALUES (993243, 1, '" & Dia & "', 0, 1, 'TESTE REL2 ESTOQUISTA', 9343, 8, " & movimento & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Transferencia_Entre_Estoque)("43",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL2 OLEO")
+                Assert.Single(l)
+                Assert.Equal(5D, CDec(Valor(t, "GridView2", l(0), "Quantidade")))
+                Assert.Equal(40D, CDec(Valor(t, "GridView2", l(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-136 report 50, Fechamentos Recebidos: a till closing received from the store in the period
+    <Fact>
+    Public Sub Relatorio50FechamentosRecebidos()
+        Ambiente.Consulta("INSERT INTO [Fechamentos Recebidos] ([Nº Caixa], [Nº Fechamento], [Loja], [Data Caixa], [Período]) VALUES (9332, 9350, 1, '" & Dia & "', 'NOITE')")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Fechamento_Recebidos_Detalhes)("50",
+            Sub(t)
+                CType(Tela.Membro(t, "chkDetalhe"), DevExpress.XtraEditors.CheckEdit).Checked = False
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView1", "Nº Caixa", "9332")
+                Assert.Single(l)
+                Assert.Equal(9350, CInt(Valor(t, "GridView1", l(0), "Contador")))
+                Assert.Equal("NOITE", CStr(Valor(t, "GridView1", l(0), "Período Abertura")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
