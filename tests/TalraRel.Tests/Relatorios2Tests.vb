@@ -39,6 +39,7 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Inventario] WHERE [Operador] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Operador] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [Fechamentos Recebidos] WHERE [Nº Caixa] = 9332")
+        Ambiente.Consulta("DELETE FROM [Giro de Mesas] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [CombosVendidos local] WHERE [CodigoCombo] = 9382")
         Ambiente.Consulta("DELETE FROM [CombosVendidosItens Local] WHERE [ComboId] = 9382")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE REL2%'")
@@ -513,6 +514,48 @@ Public Class Relatorios2Tests
                 Assert.Single(l)
                 Assert.Equal(9350, CInt(Valor(t, "GridView1", l(0), "Contador")))
                 Assert.Equal("NOITE", CStr(Valor(t, "GridView1", l(0), "Período Abertura")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-134 report 48, Giro de Mesas: how many times a table turned in the period and what it
+    ' billed, by till
+    <Fact>
+    Public Sub Relatorio48GiroDeMesas()
+        For Each faturamento In {"30", "50"}
+            Ambiente.Consulta("INSERT INTO [Giro de Mesas] ([Mesa], [Faturamento], [Data Caixa], [Loja], [Período], [Nº Caixa]) VALUES (932, '" & faturamento & "', '" & Dia & "', 1, 'NOITE', 9332)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Giro_Mesas)("48",
+            Sub(t)
+                CType(Tela.Membro(t, "chkCaixa"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView1", "Nº Caixa", "9332")
+                Assert.Single(l)
+                Assert.Equal(932, CInt(Valor(t, "GridView1", l(0), "Mesa")))
+                Assert.Equal(2, CInt(Valor(t, "GridView1", l(0), "Giro")))
+                Assert.Equal(80D, CDec(Valor(t, "GridView1", l(0), "Faturamento")))
+                Assert.Equal(40D, CDec(Valor(t, "GridView1", l(0), "Faturamento Medio")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-134 report 22, Contas a Pagar Mensal: the year's bills of an account, month by month,
+    ' with the year's total
+    <Fact>
+    Public Sub Relatorio22ContasAPagarMensal()
+        For Each conta In {"93223, 150, '2026-11-10'", "93224, 50, '2026-03-10'", "93225, 70, '2025-11-10'"}
+            Ambiente.Consulta("INSERT INTO [Contas a Pagar] ([N Controle], [Valor], [Data Vencimento], [Loja], [Credor], [Plano de Contas], [Plano de Contas2], [Deletado], [Pagamento], [Compra]) VALUES (" & conta & ", 1, 'TESTE REL2 CREDOR', 'TESTE REL2 ALUGUEL', 'TESTE REL2 DESPESAS', 0, 0, 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioContasaPagarMensal)("22",
+            Sub(t)
+                CType(Tela.Membro(t, "txtDataInicio"), Control).Text = "2026"
+                CType(Tela.Membro(t, "btFiltrar"), Control).GetType().GetMethod("PerformClick").Invoke(Tela.Membro(t, "btFiltrar"), Nothing)
+                Application.DoEvents()
+                Dim l = Linhas(t, "GridView2", "Plano de Contas2", "TESTE REL2 DESPESAS")
+                Assert.Single(l)
+                Assert.Equal(150D, CDec(Valor(t, "GridView2", l(0), "Nov")))
+                Assert.Equal(50D, CDec(Valor(t, "GridView2", l(0), "Mar")))
+                Assert.Equal(200D, CDec(Valor(t, "GridView2", l(0), "Total")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
