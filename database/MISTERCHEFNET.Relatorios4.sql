@@ -208,3 +208,12 @@ AND ((@GuidNFe IS NULL AND P.[Nº Cupom] = @Cupom) OR (@GuidNFe IS NOT NULL AND 
 GROUP BY P.[Código Produto], P.[Nome Produto]
 ORDER BY P.[Nome Produto]
 GO
+CREATE PROCEDURE [FluxoCaixa_Insert]
+@Data datetime = NULL,
+@Receber decimal(18,4) = 0,
+@Pagar decimal(18,4) = 0,
+@Saldo decimal(18,4) = 0
+AS
+-- report 6: one day's amount to receive or to pay, which the cash-flow screen sums day by day
+INSERT INTO [Fluxo de Caixa] ([Data], [receber], [pagar], [Saldo]) VALUES (@Data, @Receber, @Pagar, @Saldo)
+GO

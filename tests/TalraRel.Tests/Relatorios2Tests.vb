@@ -40,6 +40,7 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Operador] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [Fechamentos Recebidos] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Giro de Mesas] WHERE [Nº Caixa] = 9332")
+        Ambiente.Consulta("DELETE FROM [Recebimentos] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [CombosVendidos local] WHERE [CodigoCombo] = 9382")
         Ambiente.Consulta("DELETE FROM [CombosVendidosItens Local] WHERE [ComboId] = 9382")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE REL2%'")
@@ -556,6 +557,26 @@ Public Class Relatorios2Tests
                 Assert.Equal(150D, CDec(Valor(t, "GridView2", l(0), "Nov")))
                 Assert.Equal(50D, CDec(Valor(t, "GridView2", l(0), "Mar")))
                 Assert.Equal(200D, CDec(Valor(t, "GridView2", l(0), "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-126 report 6, Fluxo de Caixa: a day of the period with what is to be received (the card
+    ' payments not yet cleared) and to be paid (the open bills), day by day
+    <Fact>
+    Public Sub Relatorio6FluxoDeCaixa()
+        Const Dia6 As String = "2031-02-13"
+        Ambiente.Consulta("INSERT INTO [Contas a Pagar] ([N Controle], [Valor], [Data Vencimento], [Loja], [Credor], [Deletado], [Pagamento]) VALUES (93206, 100, '" & Dia6 & "', 1, 'TESTE REL2 CREDOR', 0, 0)")
+        Ambiente.Consulta("INSERT INTO [Contas a Pagar] ([N Controle], [Valor], [Data Vencimento], [Loja], [Credor], [Deletado], [Pagamento]) VALUES (93207, 45, '" & Dia6 & "', 1, 'TESTE REL2 CREDOR', 0, 1)")
+        Ambiente.Consulta("INSERT INTO [Recebimentos] ([Nº Caixa], [Loja], [Data Vencimento], [Valor Total], [Valor Líquido], [Compensado]) VALUES (9332, 1, '" & Dia6 & "', 32, 30, 0)")
+        Dim mensagens = AbreRelatorio(Of FRM_Fluxo_Caixa)("6",
+            Sub(t)
+                Filtra(t, CDate(Dia6), CDate(Dia6))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim l = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CDate(vista.GetRowCellValue(i, "Data")) = CDate(Dia6)).ToList()
+                Assert.Single(l)
+                Assert.Equal(30D, CDec(Valor(t, "GridView2", l(0), "Receber")))
+                Assert.Equal(100D, CDec(Valor(t, "GridView2", l(0), "Pagar")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
