@@ -41,6 +41,7 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Fechamentos Recebidos] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Giro de Mesas] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Recebimentos] WHERE [Nº Caixa] = 9332")
+        Ambiente.Consulta("DELETE FROM [Descontos] WHERE [Motivo] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [CombosVendidos local] WHERE [CodigoCombo] = 9382")
         Ambiente.Consulta("DELETE FROM [CombosVendidosItens Local] WHERE [ComboId] = 9382")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE REL2%'")
@@ -577,6 +578,22 @@ Public Class Relatorios2Tests
                 Assert.Single(l)
                 Assert.Equal(30D, CDec(Valor(t, "GridView2", l(0), "Receber")))
                 Assert.Equal(100D, CDec(Valor(t, "GridView2", l(0), "Pagar")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-135 report 31, Descontos: the day's discounts of a reason, summed in the total column
+    <Fact>
+    Public Sub Relatorio31Descontos()
+        For Each desconto In {"5", "7"}
+            Ambiente.Consulta("INSERT INTO [Descontos] ([Motivo], [Data Caixa], [Valor Desconto], [Loja], [Nº Caixa]) VALUES ('TESTE REL2 ANIVERSARIO', '" & Dia & "', " & desconto & ", 1, 9332)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioDescontos)("31",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Motivo", "TESTE REL2 ANIVERSARIO")
+                Assert.Single(l)
+                Assert.Equal(12D, CDec(Valor(t, "GridView2", l(0), "Total")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
