@@ -597,4 +597,24 @@ Public Class Relatorios2Tests
             End Sub)
         Assert.Empty(mensagens)
     End Sub
+
+    ' J-054-137 report 74, Vendas de Produtos e Adicionais: the extras sold with a product in the
+    ' period, summed
+    <Fact>
+    Public Sub Relatorio74ProdutosEAdicionais()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Grupo], [Subgrupo]) VALUES (993274, 1, 'TESTE REL2 PIZZA', 'PIZZAS', 'SALGADAS')")
+        For Each quantidade In {"2", "1"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Código Adicional], [Quantidade], [Preço], [Loja], [Data Caixa], [Composição]) VALUES (993275, 'TESTE REL2 BORDA', 993274, " & quantidade & ", 4, 1, '" & Dia & "', 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Vendas_Produtos_e_Adicionais)("74",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Adicional", "TESTE REL2 BORDA")
+                Assert.Single(l)
+                Assert.Equal("TESTE REL2 PIZZA", CStr(Valor(t, "GridView2", l(0), "Produto")))
+                Assert.Equal(3D, CDec(Valor(t, "GridView2", l(0), "Quantidade")))
+                Assert.Equal(12D, CDec(Valor(t, "GridView2", l(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
 End Class
