@@ -42,6 +42,8 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Giro de Mesas] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Recebimentos] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Descontos] WHERE [Motivo] LIKE 'TESTE REL2%'")
+        Ambiente.Consulta("DELETE FROM [pedido] WHERE [ID_PEDIDO] IN (993278, 993279)")
+        Ambiente.Consulta("DELETE FROM [pedido_item] WHERE [ID_PEDIDO] IN (993278, 993279)")
         Ambiente.Consulta("DELETE FROM [CombosVendidos local] WHERE [CodigoCombo] = 9382")
         Ambiente.Consulta("DELETE FROM [CombosVendidosItens Local] WHERE [ComboId] = 9382")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE REL2%'")
@@ -614,6 +616,26 @@ Public Class Relatorios2Tests
                 Assert.Equal("TESTE REL2 PIZZA", CStr(Valor(t, "GridView2", l(0), "Produto")))
                 Assert.Equal(3D, CDec(Valor(t, "GridView2", l(0), "Quantidade")))
                 Assert.Equal(12D, CDec(Valor(t, "GridView2", l(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-142 report 79, Clientes com Devolução em Atraso: the customer of a loan order returned after
+    ' the agreed day, with the days late; not one returned in time
+    <Fact>
+    Public Sub Relatorio79DevolucaoAtrasada()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente]) VALUES (993292, 1, 'TESTE REL2 CLIENTE')")
+        For Each pedido In {"993279, '2026-11-06'", "993278, '2026-11-02'"}
+            Ambiente.Consulta("INSERT INTO [pedido] ([ID_PEDIDO], [ID_LOJA], [Código Loja], [Código Cliente], [STATUS], [DT_RETORNO_PREVISTO], [DT_RETORNO]) VALUES (" & pedido.Split(","c)(0) & ", 1, 1, 993292, 1, '" & Dia & "'," & pedido.Split(","c)(1) & ")")
+            Ambiente.Consulta("INSERT INTO [pedido_item] ([ID_PEDIDO], [ID_LOJA], [Loja], [ID_TIPO_NOTA], [SEQ_ITEM_PEDIDO]) VALUES (" & pedido.Split(","c)(0) & ", 1, 1, 2, 1)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_ComodatoConsignacao_EmAtraso)("79",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView1", "NOME", "TESTE REL2 CLIENTE")
+                Assert.Single(l)
+                Assert.Equal(993279, CInt(Valor(t, "GridView1", l(0), "PEDIDO")))
+                Assert.Equal(3, CInt(Valor(t, "GridView1", l(0), "DIAS")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
