@@ -639,4 +639,27 @@ Public Class Relatorios2Tests
             End Sub)
         Assert.Empty(mensagens)
     End Sub
+
+    ' J-054-134 report 42, Transferência entre Lojas (listed with the multi-store licence): the stock
+    ' the ticked store sent to another in the period, summed; not a move between its own stock rooms
+    <Fact>
+    Public Sub Relatorio42TransferenciaEntreLojas()
+        Licenca_Multilojas = True
+        Licenca_Multilojas_QTDE = 10
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade]) VALUES (993242, 1, 'TESTE REL2 CAFE', 'KG')")
+        For Each movimento In {"4, 20, 1", "1, 5, 0"}
+            Ambiente.Consulta("INSERT INTO [Transferencia Estoques] ([Código Produto], [Loja], [Loja Destino], [Data], [Operador], [Código Transferencia], [Preço], [Quantidade], [Valor], [Transferência Loja]) VALUES (993242, 1, '2', '" & Dia & "', 'TESTE REL2 ESTOQUISTA', 9342, 5, " & movimento & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Transferencia_Estoque_Lojas)("42",
+            Sub(t)
+                Dim lojas = CType(Tela.Membro(t, "GridView5"), GridView)
+                lojas.SetRowCellValue(Enumerable.Range(0, lojas.DataRowCount).Single(Function(i) lojas.GetRowCellDisplayText(i, "Código Loja") = "1"), "Marcar", True)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL2 CAFE")
+                Assert.Single(l)
+                Assert.Equal(4D, CDec(Valor(t, "GridView2", l(0), "Quantidade")))
+                Assert.Equal(20D, CDec(Valor(t, "GridView2", l(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
 End Class
