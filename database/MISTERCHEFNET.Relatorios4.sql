@@ -217,3 +217,34 @@ AS
 -- report 6: one day's amount to receive or to pay, which the cash-flow screen sums day by day
 INSERT INTO [Fluxo de Caixa] ([Data], [receber], [pagar], [Saldo]) VALUES (@Data, @Receber, @Pagar, @Saldo)
 GO
+CREATE PROCEDURE [Proc_Rel_87_DebitoAutomatico]
+@Lojas varchar(4000) = NULL,
+@Contas varchar(4000) = NULL,
+@LojaPadrao int = NULL,
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@PorDataRemessa bit = 0,
+@PorDataVencimento bit = 0,
+@Conciliados bit = 0,
+@NaoConciliados bit = 0
+AS
+-- report 90 (automatic debit): the fees sent to the bank for automatic debit (the remittance control) of the chosen
+-- stores and financial accounts whose remittance date (@PorDataRemessa) or due date (@PorDataVencimento) falls in the
+-- period, reconciled and/or not; with the store's state and city, the account, document, remittance and return file
+-- numbers (NSA), the fee's kind (1 franchise, 2 advertising), value and the sales period it charges;
+-- @Lojas, @Contas: codes separated by commas
+SELECT L.[UF], L.[Cidade], R.[CodigoLoja] AS [Loja], CF.[Nome Conta] AS [NomeConta], R.[NumeroDocumento] AS [Documento],
+R.[DataGeracao] AS [DataRemessa], R.[DataVencimento], R.[DataConciliacao], R.[NumeroSequencialArquivo] AS [NSARemessa],
+R.[NumeroSequencialArquivoRetorno] AS [NSARetorno],
+CASE R.[TipoTaxa] WHEN 1 THEN 'TAXA DE FRANQUIA' WHEN 2 THEN 'TAXA DE PROPAGANDA' END AS [Tipo], R.[ValorTaxa] AS [Valor],
+CONVERT(varchar(10), R.[DataInicial], 103) + ' a ' + CONVERT(varchar(10), R.[DataFinal], 103) AS [Periodo]
+FROM [ControleRemessaDebitoAutomatico] R
+LEFT OUTER JOIN [Lojas] L ON L.[Código Loja] = R.[CodigoLoja]
+LEFT OUTER JOIN [Contas Financeiras] CF ON CF.[Código Conta] = R.[CodigoContaFinanceira] AND CF.[Loja] = @LojaPadrao
+WHERE CHARINDEX(',' + CAST(R.[CodigoLoja] AS varchar(20)) + ',', ',' + REPLACE(@Lojas, ' ', '') + ',') > 0
+AND CHARINDEX(',' + CAST(R.[CodigoContaFinanceira] AS varchar(20)) + ',', ',' + REPLACE(@Contas, ' ', '') + ',') > 0
+AND ((@PorDataRemessa = 1 AND R.[DataGeracao] >= @DataInicio AND R.[DataGeracao] < DATEADD(day, 1, @DataFim))
+OR (@PorDataVencimento = 1 AND R.[DataVencimento] >= @DataInicio AND R.[DataVencimento] < DATEADD(day, 1, @DataFim)))
+AND ((@Conciliados = 1 AND R.[Conciliado] = 1) OR (@NaoConciliados = 1 AND ISNULL(R.[Conciliado], 0) = 0))
+ORDER BY R.[CodigoLoja], R.[DataVencimento]
+GO

@@ -9454,8 +9454,9 @@ GO
 CREATE PROCEDURE [Contas_Pagar_Pagamento_Seleciona_Contas_Bancarias]
 @Loja int = NULL
 AS
--- the store's financial accounts a bill is paid from, with their cash-book balance (0: every store's, as the reports pass)
-SELECT CF.[Código Conta] AS [Código], CF.[Nome Conta] AS [Conta],
+-- the store's financial accounts a bill is paid from, with their cash-book balance (0: every store's, as the reports pass);
+-- unmarked, with agency and account number, for the report screens' account lists
+SELECT CAST(0 AS bit) AS [Marcar], CF.[Código Conta] AS [Código], CF.[Nome Conta] AS [Conta], CF.[Agencia], CF.[Conta Corrente],
 (SELECT ISNULL(SUM(ISNULL(L.[Entrada], 0) - ISNULL(L.[Saida], 0)), 0) FROM [Livro Caixa] L WHERE L.[Código Conta] = CF.[Código Conta] AND L.[Loja] = CF.[Loja] AND ISNULL(L.[Deletado], 0) = 0) AS [Saldo]
 FROM [Contas Financeiras] CF
 WHERE ISNULL(@Loja, 0) = 0 OR CF.[Loja] = @Loja

@@ -20,6 +20,7 @@ Public Class Relatorios2Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         Licenca_Multilojas = False
         FuncoesDados.Licenca_NFe = False
+        Configuracoes.Config.Licenca_Debito_Automatico = False
         Licenca_Office = False
         Limpa()
     End Sub
@@ -44,6 +45,8 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Descontos] WHERE [Motivo] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [pedido] WHERE [ID_PEDIDO] IN (993278, 993279)")
         Ambiente.Consulta("DELETE FROM [pedido_item] WHERE [ID_PEDIDO] IN (993278, 993279)")
+        Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Código Conta] = 9390")
+        Ambiente.Consulta("DELETE FROM [ControleRemessaDebitoAutomatico] WHERE [NumeroDocumento] = 9390")
         Ambiente.Consulta("DELETE FROM [CombosVendidos local] WHERE [CodigoCombo] = 9382")
         Ambiente.Consulta("DELETE FROM [CombosVendidosItens Local] WHERE [ComboId] = 9382")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE REL2%'")
@@ -659,6 +662,29 @@ Public Class Relatorios2Tests
                 Assert.Single(l)
                 Assert.Equal(4D, CDec(Valor(t, "GridView2", l(0), "Quantidade")))
                 Assert.Equal(20D, CDec(Valor(t, "GridView2", l(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-126 report 90, Débito Automático (listed with its licence): the franchise fee sent to the
+    ' bank from the ticked account, by remittance date, with its document, value and sales period
+    <Fact>
+    Public Sub Relatorio90DebitoAutomatico()
+        Configuracoes.Config.Licenca_Debito_Automatico = True
+        Ambiente.Consulta("INSERT INTO [Contas Financeiras] ([Código Conta], [Loja], [Nome Conta]) VALUES (9390, 1, 'TESTE REL2 BANCO')")
+        Ambiente.Consulta("INSERT INTO [ControleRemessaDebitoAutomatico] ([CodigoLoja], [CodigoContaFinanceira], [NumeroDocumento], [NumeroSequencialArquivo], [TipoTaxa], [ValorBruto], [ValorTaxa], [DataInicial], [DataFinal], [DataVencimento], [DataGeracao], [RemessaGerada], [Conciliado]) VALUES (1, 9390, 9390, 17, 1, 1000, 50, '2026-10-01', '2026-10-31', '2026-11-20', '" & Dia & "', 1, 0)")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioDebitoAutomatico)("90",
+            Sub(t)
+                Dim contas = CType(Tela.Membro(t, "gvContas"), GridView)
+                contas.SetRowCellValue(Enumerable.Range(0, contas.DataRowCount).Single(Function(i) contas.GetRowCellDisplayText(i, "Código") = "9390"), "Marcar", True)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "gvDados", "Documento", "9390")
+                Assert.Single(l)
+                Assert.Equal("TESTE REL2 BANCO", CStr(Valor(t, "gvDados", l(0), "NomeConta")))
+                Assert.Equal(17, CInt(Valor(t, "gvDados", l(0), "NSARemessa")))
+                Assert.Equal(50D, CDec(Valor(t, "gvDados", l(0), "Valor")))
+                Assert.Equal("TAXA DE FRANQUIA", CStr(Valor(t, "gvDados", l(0), "Tipo")))
+                Assert.Equal("01/10/2026 a 31/10/2026", CStr(Valor(t, "gvDados", l(0), "Periodo")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
