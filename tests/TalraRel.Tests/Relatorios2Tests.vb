@@ -688,4 +688,20 @@ Public Class Relatorios2Tests
             End Sub)
         Assert.Empty(mensagens)
     End Sub
+
+    ' report 90 with neither reconciled nor unreconciled checked: it says so and lists nothing
+    <Fact>
+    Public Sub Relatorio90SemConciliacaoAvisa()
+        Configuracoes.Config.Licenca_Debito_Automatico = True
+        Dim linhas As Integer = -1
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioDebitoAutomatico)("90",
+            Sub(t)
+                CType(Tela.Membro(t, "chkConciliado"), DevExpress.XtraEditors.CheckEdit).Checked = False
+                CType(Tela.Membro(t, "chkNaoConciliado"), DevExpress.XtraEditors.CheckEdit).Checked = False
+                Filtra(t, CDate(Dia), CDate(Dia))
+                linhas = CType(Tela.Membro(t, "gvDados"), GridView).DataRowCount
+            End Sub)
+        Assert.Equal({"Selecione ao menos um tipo de filtro: " & vbNewLine & "CONCILIADO ou NÃO CONCILIADO"}, mensagens)
+        Assert.Equal(0, linhas)
+    End Sub
 End Class
