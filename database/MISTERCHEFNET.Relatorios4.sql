@@ -30,7 +30,8 @@ AS
 -- report 87: the analytic record of the daily movement, the sales (products, not their parts) of the till days
 -- of the period by store, day (by period and till when asked), tax situation, CFOP, CST and rate, with their
 -- total, ICMS/ISS base (the taxed sales) and tax; @Lojas: the chosen stores, each followed by a comma;
--- @NFCe / @SAT: the NFC-e / SAT receipts (neither: the other receipts)
+-- @NFCe / @SAT: the NFC-e / SAT receipts (neither: the other receipts); without the multi-store licence
+-- (@Multilojas 0) the one store's sales, whatever the list
 SELECT P.[Loja], P.[Data Caixa] AS [Data movimento],
 CASE WHEN @Periodo = 1 THEN P.[Período] END AS [Periodo], CASE WHEN @Caixa = 1 THEN P.[Nº Caixa] END AS [Nº Caixa],
 P.[Tributo], P.[CFOP], P.[CST], ISNULL(P.[Imposto], 0) AS [Aliquota],
@@ -39,7 +40,7 @@ SUM(CASE WHEN ISNULL(P.[Imposto], 0) > 0 THEN P.[Quantidade] * P.[Preço] ELSE 0
 SUM(P.[Quantidade] * P.[Preço] * ISNULL(P.[Imposto], 0) / 100) AS [ValorIcmsIss]
 FROM [Produto] P
 WHERE ISNULL(P.[Composição], 0) = 0 AND P.[Data Caixa] >= @DataInicio AND P.[Data Caixa] <= @DataFim
-AND CHARINDEX(',' + CAST(P.[Loja] AS varchar(20)) + ',', ',' + REPLACE(@Lojas, ' ', '')) > 0
+AND (@Multilojas = 0 OR CHARINDEX(',' + CAST(P.[Loja] AS varchar(20)) + ',', ',' + REPLACE(@Lojas, ' ', '')) > 0)
 AND ((@NFCe = 1 AND ISNULL(P.[NFCe], 0) = 1) OR (@SAT = 1 AND ISNULL(P.[SAT], 0) = 1)
 OR (@NFCe = 0 AND @SAT = 0 AND ISNULL(P.[NFCe], 0) = 0 AND ISNULL(P.[SAT], 0) = 0))
 GROUP BY P.[Loja], P.[Data Caixa], CASE WHEN @Periodo = 1 THEN P.[Período] END, CASE WHEN @Caixa = 1 THEN P.[Nº Caixa] END, P.[Tributo], P.[CFOP], P.[CST], ISNULL(P.[Imposto], 0)
@@ -200,6 +201,8 @@ CREATE PROCEDURE [Proc_Rel_92_ConsumoClientesDetalhado_Produtos]
 AS
 -- report 92: the products of one of the customer's documents: the receipt's sales of that till day in the store
 -- (a note's by its guid), with quantity, value, discount and net value
+-- unused: @DataVisita (the receipt is found by its till day and number), @CodigoCliente (the receipt or note
+-- picked is already the customer's), @NumeroNota (a note is found by its guid)
 SELECT P.[Código Produto], P.[Nome Produto], SUM(P.[Quantidade]) AS [Quantidade], SUM(P.[Quantidade] * P.[Preço]) AS [Valor],
 SUM(ISNULL(P.[DESCONTO], 0)) AS [Desconto], SUM(P.[Quantidade] * P.[Preço]) - SUM(ISNULL(P.[DESCONTO], 0)) AS [Valor Liquido]
 FROM [Produto] P
