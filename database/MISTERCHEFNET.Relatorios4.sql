@@ -31,7 +31,7 @@ AS
 -- of the period by store, day (by period and till when asked), tax situation, CFOP, CST and rate, with their
 -- total, ICMS/ISS base (the taxed sales) and tax; @Lojas: the chosen stores, each followed by a comma;
 -- @NFCe / @SAT: the NFC-e / SAT receipts (neither: the other receipts); without the multi-store licence
--- (@Multilojas 0) the one store's sales, whatever the list
+-- (@Multilojas 0) the list is not read: such a licence has its one store
 SELECT P.[Loja], P.[Data Caixa] AS [Data movimento],
 CASE WHEN @Periodo = 1 THEN P.[Período] END AS [Periodo], CASE WHEN @Caixa = 1 THEN P.[Nº Caixa] END AS [Nº Caixa],
 P.[Tributo], P.[CFOP], P.[CST], ISNULL(P.[Imposto], 0) AS [Aliquota],
