@@ -323,7 +323,8 @@ CREATE PROCEDURE [Mapa_Entrega_Pedidos_Novo]
 @EntregaProgramada bit = 0,
 @Filtro varchar(500) = ''
 AS
--- the delivery orders still open in [Movimentação] (one row per order, with its customer), for
+-- the closed delivery orders waiting in [Movimentação] under the delivery table -8888 for their
+-- dispatch and return (one row per order, with its customer), for
 -- one customer when @Cliente is not 0; with @EntregaProgramada 1 the scheduled ones, narrowed by
 -- the map filter's clause (@Filtro, "And ..." on M. and C.)
 DECLARE @SQL varchar(4000)
@@ -334,7 +335,7 @@ SET @SQL = 'SELECT CAST(M.[Nº Cupom Entrega] AS varchar(20)) AS [Pedido], MAX(I
  + 'MAX(CAST(ISNULL(M.[Retirada Balcão], 0) AS int)) AS [RetiradaBalcao], MAX(C.[NomeIntegracao]) AS [NomeIntegracao], MAX(M.[PagoOnline]) AS [PagoOnline], '
  + 'SUM(M.[Quantidade] * M.[Preço]) AS [Valor], MAX(M.[Código Cliente]) AS [Código Cliente] '
  + 'FROM [Movimentação] M LEFT JOIN [Clientes] C ON C.[Código Cliente] = M.[Código Cliente] AND C.[Loja] = ' + CAST(ISNULL(@Loja, 0) AS varchar(10)) + ' '
- + 'WHERE M.[Nº Cupom Entrega] IS NOT NULL AND ISNULL(M.[Encerrado], 0) = 0 AND ISNULL(M.[loja], ' + CAST(ISNULL(@Loja, 0) AS varchar(10)) + ') = ' + CAST(ISNULL(@Loja, 0) AS varchar(10)) + ' '
+ + 'WHERE M.[Nº Cupom Entrega] IS NOT NULL AND M.[Mesa] = -8888 AND ISNULL(M.[loja], ' + CAST(ISNULL(@Loja, 0) AS varchar(10)) + ') = ' + CAST(ISNULL(@Loja, 0) AS varchar(10)) + ' '
 IF ISNULL(@Cliente, 0) <> 0
 SET @SQL = @SQL + 'And M.[Código Cliente] = ' + CAST(@Cliente AS varchar(10)) + ' '
 IF @EntregaProgramada = 1
@@ -345,9 +346,9 @@ GO
 CREATE PROCEDURE [Mapa_Entrega_Produtos_Novo]
 @Pedido int = NULL
 AS
--- the items of one open delivery order
+-- the items of one delivery order on the map
 SELECT [Código Produto] AS [Codigo], [Nome Produto] AS [Produto], [Quantidade], ([Quantidade] * [Preço]) AS [Valor], [Observação] AS [Observacao], [Contador Inteiros] AS [Item]
-FROM [Movimentação] WHERE [Nº Cupom Entrega] = @Pedido AND ISNULL([Encerrado], 0) = 0
+FROM [Movimentação] WHERE [Nº Cupom Entrega] = @Pedido AND [Mesa] = -8888
 ORDER BY [Contador Inteiros]
 GO
 CREATE PROCEDURE [Numero_Cupom_Zerado_Inserir]

@@ -2786,7 +2786,20 @@ CREATE TABLE [Entrega Pagamento] (
 GO
 CREATE TABLE [Entrega Ultimo Pedido] (
 [Código Cliente] int NULL,
-[Loja Cliente] varchar(100) NULL
+[Loja Cliente] varchar(100) NULL,
+[Código Produto] float NULL,
+[Contador Inteiros] int NULL,
+[Data Caixa] datetime NULL,
+[Garçom] varchar(100) NULL,
+[Loja] int NULL,
+[Nº Cupom] varchar(20) NULL,
+[Nome Produto] varchar(100) NULL,
+[Observação] varchar(255) NULL,
+[Operador] varchar(100) NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Nome Funcionário] varchar(100) NULL,
+[GuidVenda] varchar(50) NULL
 )
 GO
 CREATE TABLE [errosefaznfce] (
@@ -4269,7 +4282,7 @@ CREATE TABLE [Movimentação] (
 [Gerado] decimal(18,4) NULL,
 [CooConferenciaConta] decimal(18,4) NULL,
 [NumeroSerieECFConferenciaConta] varchar(50) NULL,
-[Data/Hora] datetime NULL,
+[Data/Hora] datetime NULL DEFAULT GETDATE(),
 [telefone] varchar(20) NULL,
 [Nº NFD] int NULL,
 [Cobrar Consumação] bit NULL DEFAULT 0,
@@ -4311,7 +4324,7 @@ CREATE TABLE [Movimentação] (
 [Quantidade Original] decimal(18,4) NULL,
 [ItemCancelado] bit NULL DEFAULT 0,
 [Conferencia_Conta_ECF_CER_COO] varchar(100) NULL,
-[Taxa Entrega] varchar(100) NULL,
+[Taxa Entrega] decimal(18,4) NULL,
 [cpfSocioTorcedor] varchar(20) NULL,
 [ImprimirItem] bit NULL DEFAULT 0,
 [ColCodigo] int NULL,
@@ -9496,9 +9509,11 @@ CREATE PROCEDURE [Entrega_Pagamento_Inserir]
 @Nº_Pedido_1 int = NULL,
 @Forma_de_Pagamento_2 varchar(255) = NULL,
 @Valor_3 decimal(18,4) = NULL,
-@Codigo_4 int = NULL
+@Codigo_4 int = NULL,
+@SinalCaixaFechado bit = 0,
+@PagamentoTef bit = 0
 AS
-INSERT INTO [Entrega Pagamento] ([Nº Pedido], [Forma de Pagamento], [Valor], [Codigo]) VALUES (@Nº_Pedido_1, @Forma_de_Pagamento_2, @Valor_3, @Codigo_4)
+INSERT INTO [Entrega Pagamento] ([Nº Pedido], [Forma de Pagamento], [Valor], [Codigo], [SinalCaixaFechado], [PagamentoTef]) VALUES (@Nº_Pedido_1, @Forma_de_Pagamento_2, @Valor_3, @Codigo_4, @SinalCaixaFechado, @PagamentoTef)
 GO
 CREATE PROCEDURE [Estoque_Atualizar_Item_Composto]
 @CodigoProduto int = NULL,
@@ -13158,7 +13173,7 @@ CREATE PROCEDURE [Produto_Seleciona_Dados]
 @arzCodigo decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE [Código Produto] = @arzCodigo AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT *, [Pesável] AS [Pesavel] FROM [Estoque] WHERE [Código Produto] = @arzCodigo AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Produto_Seleciona_Dados_Venda]
 @Codigo_Produto_1 float = NULL,

@@ -10,31 +10,33 @@ Public Class EntregaTests
     Implements IDisposable
 
     Public Sub New()
-        Ambiente.Prepara()
-        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"}))
-        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
-        Licenca_Office = True
-        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
+        Tela.Retaguarda()
         Limpa()
         ' a customer of store 1 in its neighbourhood, with that neighbourhood's delivery fee
         Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Telefone], [Nome Cliente], [Endereço], [Numero], [Bairro], [Taxa Entrega]) VALUES (99901, 1, '1133339901', 'TESTE ENTREGA', 'RUA TESTE', 10, 'TESTE BAIRRO', 4.5)")
+        ' the delivery fee product (997) and a pizza of store 1
+        Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 997 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (997, 'TESTE TAXA', 1, 1, 'F', 'UN')")
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+                          "VALUES (999011, 'TESTE PIZZA', 25, 1, 0, 'F', 0, 0, 100, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Limpa()
+        Ambiente.Consulta("UPDATE [Configurações Entrega] SET [Imprimir Cupom na Expedição] = 0")
         Licenca_Office = False
         ComCLS.FrmVenda = Nothing
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Código Cliente] = 99901; DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = 99901")
+        Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Código Cliente] = 99901; DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 29; DELETE FROM [Entrega Pagamento] WHERE [Nº Pedido] IN (SELECT [Nº Cupom] FROM [Contas Fechadas] WHERE [Código Cliente] = 99901); DELETE FROM [Contas Fechadas] WHERE [Código Cliente] = 99901; DELETE FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = 99901; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = 99901 OR [Código Cliente] = 99901; DELETE FROM [Estoque] WHERE [Código Produto] = 999011 OR [Nome Produto] = 'TESTE TAXA'")
     End Sub
 
-    ' J-054-78: an open delivery order shows on the map with its customer, and its items with the fee
+    ' J-054-78: a closed delivery order waiting under the delivery table shows on the map with its
+    ' customer, and the focused order's items
     <Fact>
-    Public Sub MapaMostraPedidoComTaxa()
-        Ambiente.Consulta("INSERT INTO [Movimentação] ([Nº Cupom Entrega], [Código Cliente], [loja], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Data/Hora], [Encerrado]) VALUES " &
-                          "(99901, 99901, 1, 601, 'PIZZA MUSSARELA', 1, 25, 1, GETDATE(), 0), (99901, 99901, 1, 997, 'TAXA ENTREGA', 1, 4.5, 2, GETDATE(), 0)")
+    Public Sub MapaMostraPedidoEItens()
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Nº Cupom Entrega], [Código Cliente], [loja], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Data/Hora], [Encerrado], [Taxa Entrega]) VALUES " &
+                          "(-8888, 99901, 99901, 1, 601, 'PIZZA MUSSARELA', 1, 25, 1, GETDATE(), 1, 4.5), (-8888, 99901, 99901, 1, 602, 'PIZZA CALABRESA', 2, 20, 2, GETDATE(), 1, 4.5)")
         ' as Vendas ▸ Mapa de Entregas opens it
         ComCLS.FrmVenda = "Entrega"
         Dim mapa As New FRM_Vendas_Entrega_Mapa_1024x768
@@ -49,8 +51,83 @@ Public Class EntregaTests
             pedidos.FocusedRowHandle = linha
             Assert.True(CBool(GetType(FRM_Vendas_Entrega_Mapa_1024x768).GetMethod("ProdutoSelect", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(mapa, Nothing)))
             Dim itens = CType(Membro(mapa, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
-            Dim taxa = Enumerable.Range(0, itens.DataRowCount).Single(Function(i) CInt(itens.GetRowCellValue(i, "Codigo")) = 997)
-            Assert.Equal(4.5D, CDec(itens.GetRowCellValue(taxa, "Valor")))
+            Assert.Equal(2, itens.DataRowCount)
+            Dim calabresa = Enumerable.Range(0, itens.DataRowCount).Single(Function(i) CInt(itens.GetRowCellValue(i, "Codigo")) = 602)
+            Assert.Equal(40D, CDec(itens.GetRowCellValue(calabresa, "Valor")))
+        Finally
+            mapa.Dispose()
+        End Try
+    End Sub
+
+    ' J-054-77: a phone order for the seeded customer, found by its phone, one pizza, closed with cash
+    ' on the payment screen: the order is saved under the delivery table with the customer's
+    ' neighbourhood fee, its bill holds the fee, and it waits on the delivery map
+    <Fact>
+    Public Sub PedidoGravadoComTaxaDoBairro()
+        ComCLS.FrmVenda = "Entrega"
+        ' the operator's session on this terminal and the open register, as the start leaves them
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE ENTREGA', '1', 29)")
+        ' a store that prints the order at dispatch and issues its receipt when the driver returns
+        Ambiente.Consulta("UPDATE [Configurações Entrega] SET [Imprimir Cupom na Expedição] = 1")
+        ' the payment screen: Enter on the empty value fills the amount due, Enter adds it in cash,
+        ' Enter on the pick-up box ends it
+        Dim total As String = ""
+        Dim pagamento As New Timer With {.Interval = 300}
+        AddHandler pagamento.Tick, Sub()
+                                       For Each p In Application.OpenForms.OfType(Of Frm_Vendas_Entrega_Pagamento_2)().Where(Function(f) f.Visible).ToList()
+                                           pagamento.Stop()
+                                           Dim adiciona = GetType(Frm_Vendas_Entrega_Pagamento_2).GetMethod("AdicionaPgtoGrid", Tela.Flags)
+                                           adiciona.Invoke(p, Nothing)
+                                           total = CType(Tela.Membro(p, "txtValor"), Control).Text
+                                           adiciona.Invoke(p, Nothing)
+                                           GetType(Frm_Vendas_Entrega_Pagamento_2).GetMethod("FinalizaPgtoEntrega", Tela.Flags).Invoke(p, {False})
+                                       Next
+                                   End Sub
+        pagamento.Start()
+        Dim prompt As String = ""
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Entrega)(Sub() FuncoesDados.FrmVendaEntrega(Nothing, False),
+            Sub(t)
+                Dim digita = Sub(texto As String)
+                                 If texto IsNot Nothing Then CType(Tela.Membro(t, "txtInputDado"), Control).Text = texto
+                                 t.AnalisaEnter(False)
+                                 Application.DoEvents()
+                             End Sub
+                Try
+                    Dim ate = Date.Now.AddSeconds(20)
+                    While CType(Tela.Membro(t, "lblOperacoes"), Control).Text <> "Telefone" AndAlso Date.Now < ate
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(50)
+                    End While
+                    digita("1133339901")    ' the customer
+                    digita("999011")        ' code
+                    digita(Nothing)         ' quantity 1
+                    digita(Nothing)         ' ends the order: the payment screen
+                    prompt = CType(Tela.Membro(t, "lblOperacoes"), Control).Text
+                Finally
+                    t.GetType().GetField("AllowClose", Tela.Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        pagamento.Dispose()
+        ' 25,00 and the fee of 4,50
+        Assert.True(total = "29,50", total & ": " & String.Join(" / ", mensagens))
+        Assert.Equal("Telefone", prompt)
+        Dim pedido = Ambiente.Consulta("SELECT [Nº Cupom Entrega], [Taxa Entrega] FROM [Movimentação] WHERE [Código Cliente] = 99901 AND [Mesa] = -8888")
+        Assert.True(pedido.Rows.Count = 1, String.Join(" / ", mensagens))
+        Assert.Equal(4.5D, CDec(pedido.Rows(0)("Taxa Entrega")))
+        Dim numero = CInt(pedido.Rows(0)("Nº Cupom Entrega"))
+        Assert.Equal(4.5D, CDec(Ambiente.Consulta("SELECT [Taxa Entrega] FROM [Contas Fechadas] WHERE [Nº Cupom] = " & numero).Rows(0)(0)))
+        ' the order on the delivery map, with its customer, as Vendas ▸ Mapa de Entregas opens it
+        ComCLS.FrmVenda = "Entrega"
+        Dim mapa As New FRM_Vendas_Entrega_Mapa_1024x768
+        Try
+            Dim carregado As Boolean
+            Dim avisos = Ambiente.FechandoMensagens(Sub() carregado = mapa.FrmLoad())
+            Assert.True(carregado AndAlso avisos.Count = 0, String.Join(" / ", avisos))
+            Dim pedidos = CType(Membro(mapa, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim linha = Enumerable.Range(0, pedidos.DataRowCount).Single(Function(i) CStr(pedidos.GetRowCellValue(i, "Pedido")) = CStr(numero))
+            Assert.Equal("TESTE ENTREGA", CStr(pedidos.GetRowCellValue(linha, "Nome")))
         Finally
             mapa.Dispose()
         End Try

@@ -1987,7 +1987,7 @@ Partial Public Class ClasseFuncoesGerais
                     ' Delivery writes NumViasRes copies into one spool file, after the printer
                     ' header and before TextoFinal. A value of 3 gives three copies; 1 or less
                     ' gives one.
-                    Dim NumViasRes As Integer = CDec(MontaViasArquivoImpressao(aqrIni, ImpressaoPT, Terminal))
+                    Dim NumViasRes As Integer = C_decCampo(MontaViasArquivoImpressao(aqrIni, ImpressaoPT, Terminal))
                     Dim OutraVia As String = TextoCabecalhoArquivo
 
                     If UCase(TelaTP) = "ENTREGA" Then
