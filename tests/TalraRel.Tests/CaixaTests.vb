@@ -123,15 +123,64 @@ Public Class CaixaTests
         Assert.Equal(CInt(fechamento.Rows(0)("Nº Fechamento")), CInt(abertura.Rows(0)(0)))
     End Sub
 
-    ' runs acao, answering each message box with its default button (the screens stay open)
-    Private Shared Function Respondendo(ByVal acao As Action) As List(Of String)
+    ' J-054-84 in ECF mode: the closing offers the day's Z reduction and asks again before it; the
+    ' Z checks the ECF's serial against the licence file, which is absent here, so the ECF is left
+    ' untouched with the program's own messages while the register's closing stays recorded
+    <Fact>
+    Public Sub FechamentoEmECFPedeReducaoZEChecaLicenca()
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 120, 'TESTE CAIXA', 1, 9, '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        IO.Directory.CreateDirectory("C:/Ms/MisterChefNet/PDV/Dados/Fechamentos/Impressos")
+        ' a register with a Bematech ECF that closes the fiscal day with the register
+        Dim modelo = Config.Config_Perifericos_Modelo_ECF, serie = Config.Config_Perifericos_Serie_ECF, emiteZ = Config.Config_Perifericos_EmitirZ_Fechamento_Caixa
+        Config.Config_Perifericos_Modelo_ECF = "BEMATECH MP4200"
+        Config.Config_Perifericos_Serie_ECF = "BE091010100011234567"
+        Config.Config_Perifericos_EmitirZ_Fechamento_Caixa = True
+        ComCLS.UsandoECF = True
+        Dim antes = If(IO.File.Exists("BemaFI32.txt"), IO.File.ReadAllText("BemaFI32.txt"), "")
+        Try
+            Dim tela As New FRM_Fechamento_Caixa_New
+            Dim fechado As Boolean
+            Dim relogio As New Timer With {.Interval = 300}
+            AddHandler relogio.Tick, Sub()
+                                         If Not tela.Visible Then Return
+                                         relogio.Stop()
+                                         fechado = tela.finaliza(True, False)
+                                         tela.Close()
+                                     End Sub
+            relogio.Start()
+            Dim mensagens = Respondendo(Sub() tela.ShowDialog(), "Redução Z")
+            relogio.Dispose()
+            Assert.True(fechado, String.Join(" / ", mensagens))
+            Assert.Equal(2, mensagens.Where(Function(m) m.Contains("Redução Z deste ECF")).Count())
+            Assert.Contains(mensagens, Function(m) m.Contains("Arquivo de licença não encontrado"))
+            Assert.Contains(mensagens, Function(m) m.Contains("Erro ao efetuar a redução Z"))
+            Assert.DoesNotContain("ReducaoZ|", If(IO.File.Exists("BemaFI32.txt"), IO.File.ReadAllText("BemaFI32.txt"), "").Substring(antes.Length))
+            Assert.Equal(1, Ambiente.Consulta("SELECT 1 FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9 AND [Finalizado] = 1").Rows.Count)
+        Finally
+            ComCLS.UsandoECF = False
+            Config.Config_Perifericos_Modelo_ECF = modelo
+            Config.Config_Perifericos_Serie_ECF = serie
+            Config.Config_Perifericos_EmitirZ_Fechamento_Caixa = emiteZ
+        End Try
+    End Sub
+
+    ' runs acao, answering each message box with its default button (the screens stay open), and
+    ' Yes to those whose text holds sim
+    Private Shared Function Respondendo(ByVal acao As Action, Optional ByVal sim As String = Nothing) As List(Of String)
         Dim textos As New List(Of String)
         Dim fechador As New Timer With {.Interval = 300}
         AddHandler fechador.Tick, Sub()
                                       For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
                                           textos.Add(String.Join("|", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
                                           ' the default button, as Enter answers it
-                                          If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.Close()
+                                          Dim yes = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)
+                                          If sim IsNot Nothing AndAlso yes IsNot Nothing AndAlso textos.Last().Contains(sim) Then
+                                              yes.PerformClick()
+                                          ElseIf f.AcceptButton IsNot Nothing Then
+                                              f.AcceptButton.PerformClick()
+                                          Else
+                                              f.Close()
+                                          End If
                                       Next
                                   End Sub
         fechador.Start()
