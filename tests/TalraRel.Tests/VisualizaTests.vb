@@ -26,7 +26,7 @@ Public Class VisualizaTests
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Produto Local] WHERE [Código Produto] = 999001")
+        Ambiente.Consulta("DELETE FROM [Produto Local] WHERE [Código Produto] = 999001; DELETE FROM [Caixas em Uso] WHERE [Numero Caixa] = 929; DELETE FROM [Caixa Local] WHERE [Nº Cupom] = 99929")
     End Sub
 
     ' J-054-90: the products sold by hour show the seeded sale under its hour only
@@ -52,6 +52,31 @@ Public Class VisualizaTests
         Assert.Equal(3D, CDec(quantidade))
         Assert.Contains("14", colunas)
         Assert.DoesNotContain("13", colunas)
+    End Sub
+
+    ' J-054-89: the receipts of each register in use, read from the register's own database: its cash
+    ' sum as the register holds it
+    <Fact>
+    Public Sub RecebimentosPorCaixaMostraODinheiro()
+        Ambiente.Consulta("INSERT INTO [Caixas em Uso] ([Nome Caixa], [Numero Caixa], [Loja], [Data Caixa]) VALUES ('localhost', 929, 1, GETDATE())")
+        Ambiente.Consulta("INSERT INTO [Caixa Local] ([Nº Cupom], [tipo pagamento], [valor total], [sangria], [nº caixa], [Loja], [Operador]) VALUES (99929, 'DINHEIRO', 37.5, 0, '929', 1, 'TESTE VISUALIZA')")
+        Dim dinheiro As Object = Nothing
+        Dim mensagens = Tela.Abre(Of FRM_Visualiza_Caixas)(Sub() TelaVisualizaCaixas(False),
+            Sub(t)
+                ' the screen reads the registers from its timer, once shown
+                Dim grade = CType(Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Dim ate = Date.Now.AddSeconds(20)
+                While grade.DataRowCount = 0 AndAlso Date.Now < ate
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                End While
+                For i = 0 To grade.DataRowCount - 1
+                    If CStr(grade.GetRowCellValue(i, "Caixa")) = "localhost" Then dinheiro = grade.GetRowCellValue(i, "Dinheiro")
+                Next
+            End Sub)
+        Dim soma = CDec(Ambiente.Consulta("SELECT SUM([valor total]) FROM [Caixa Local] WHERE [tipo pagamento] = 'DINHEIRO' AND ISNULL([sangria], 0) = 0").Rows(0)(0))
+        Assert.True(dinheiro IsNot Nothing, String.Join(" / ", mensagens))
+        Assert.Equal(soma, CDec(dinheiro))
     End Sub
 
     Private Shared Function Membro(ByVal o As Object, ByVal nome As String) As Object
