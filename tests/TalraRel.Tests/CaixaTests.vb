@@ -28,7 +28,7 @@ Public Class CaixaTests
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Abertura Controle]; DELETE FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Nº Cupons Zerados] WHERE [Nº Caixa] = 9; DELETE FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA'")
+        Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Abertura Controle]; DELETE FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Nº Cupons Zerados] WHERE [Nº Caixa] = 9; DELETE FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA'; DELETE FROM [Caixas em Uso] WHERE [Numero Caixa] = 9")
     End Sub
 
     ' J-054-83: the register opens with the float typed on its screen

@@ -79,6 +79,29 @@ Public Class VisualizaTests
         Assert.Equal(soma, CDec(dinheiro))
     End Sub
 
+    ' J-054-91: the movement summary gathers each register's receipts into [Visualiza Resumo] and
+    ' shows the takings (every register in use here is this machine, each read from its database)
+    <Fact>
+    Public Sub ResumoMostraFaturamentoDoCaixa()
+        Ambiente.Consulta("INSERT INTO [Caixas em Uso] ([Nome Caixa], [Numero Caixa], [Loja], [Data Caixa]) VALUES ('localhost', 929, 1, GETDATE())")
+        Ambiente.Consulta("INSERT INTO [Caixa Local] ([Nº Cupom], [tipo pagamento], [valor total], [sangria], [repique], [crédito pendura], [nº caixa], [Loja], [Setor], [Número Pessoas]) VALUES (99929, 'DINHEIRO', 37.5, 0, 0, 0, '929', 1, 'SALAO', 2)")
+        Dim faturamento As Object = Nothing
+        Dim mensagens = Tela.Abre(Of FRM_Visualiza_Resumo)(Sub() TelaVisualizaResumo(False),
+            Sub(t)
+                Dim grade = CType(Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Dim ate = Date.Now.AddSeconds(20)
+                While grade.DataRowCount = 0 AndAlso Date.Now < ate
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                End While
+                If grade.DataRowCount = 1 Then faturamento = grade.GetRowCellValue(0, "Faturamento")
+            End Sub)
+        Dim soma = CDec(Ambiente.Consulta("SELECT SUM([valor total]) FROM [Caixa Local] WHERE [sangria] = 0 AND [repique] = 0 AND [crédito pendura] = 0").Rows(0)(0)) *
+                   CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [Caixas em Uso] WHERE UPPER([Nome Caixa]) = 'LOCALHOST'").Rows(0)(0))
+        Assert.True(faturamento IsNot Nothing, String.Join(" / ", mensagens))
+        Assert.Equal(soma, CDec(faturamento))
+    End Sub
+
     Private Shared Function Membro(ByVal o As Object, ByVal nome As String) As Object
         Return o.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
     End Function
