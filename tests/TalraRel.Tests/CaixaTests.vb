@@ -123,6 +123,52 @@ Public Class CaixaTests
         Assert.Equal(CInt(fechamento.Rows(0)("Nº Fechamento")), CInt(abertura.Rows(0)(0)))
     End Sub
 
+    ' J-054-88: a closing's zipped tape, listed by Caixa ▸ Reimprime Fechamentos, is sent to the
+    ' spool again
+    <Fact>
+    Public Sub ReimpressaoDoFechamentoVaiAoSpool()
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 120, 'TESTE CAIXA', 1, 9, '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        IO.Directory.CreateDirectory("C:/Ms/MisterChefNet/PDV/Dados/Fechamentos/Impressos")
+        IO.Directory.CreateDirectory("C:/Ms/Spool")
+        Dim fechamento As New FRM_Fechamento_Caixa_New
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     If Not fechamento.Visible Then Return
+                                     relogio.Stop()
+                                     fechamento.finaliza(True, False)
+                                     fechamento.Close()
+                                 End Sub
+        relogio.Start()
+        Respondendo(Sub() fechamento.ShowDialog())
+        relogio.Dispose()
+        Dim zip = ComCLS.ArquivoTxtFechamentoZip.Replace(".txt", ".zip")
+        Assert.True(IO.File.Exists("C:/Ms/MisterChefNet/PDV/Dados/Fechamentos/Impressos/" & zip), zip)
+        Dim spool = "C:/Ms/Spool/" & ComCLS.ArquivoTxtFechamentoZip
+        If IO.File.Exists(spool) Then IO.File.Delete(spool)
+        ' operator 1, with every right
+        Config.ConfigUsuarioCodigo = "1"
+        Dim mensagens = Tela.Abre(Of Frm_Reimpressao_Caixas)(Sub() TelaReimprimeFechamentosCaixas(False),
+            Sub(t)
+                Dim grade = CType(Tela.Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Dim ate = Date.Now.AddSeconds(10)
+                While grade.DataRowCount = 0 AndAlso Date.Now < ate
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                End While
+                Try
+                    For i = 0 To grade.DataRowCount - 1
+                        If CStr(grade.GetRowCellValue(i, "Arquivo")) = zip Then grade.FocusedRowHandle = i
+                    Next
+                    Tela.Clica(t, "btnMenuImprimir")
+                Finally
+                    ' the screen closes only through Fim
+                    Tela.Clica(t, "btnFim")
+                End Try
+            End Sub)
+        Assert.Contains("Impressao solicitada !", mensagens)
+        Assert.True(IO.File.Exists(spool), String.Join(" / ", mensagens))
+    End Sub
+
     ' J-054-84 in ECF mode: the closing offers the day's Z reduction and asks again before it; the
     ' Z checks the ECF's serial against the licence file, which is absent here, so the ECF is left
     ' untouched with the program's own messages while the register's closing stays recorded
