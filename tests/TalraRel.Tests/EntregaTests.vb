@@ -59,11 +59,9 @@ Public Class EntregaTests
         End Try
     End Sub
 
-    ' J-054-77: a phone order for the seeded customer, found by its phone, one pizza, closed with cash
-    ' on the payment screen: the order is saved under the delivery table with the customer's
-    ' neighbourhood fee, its bill holds the fee, and it waits on the delivery map
-    <Fact>
-    Public Sub PedidoGravadoComTaxaDoBairro()
+    ' a phone order for the seeded customer, found by its phone, one pizza, closed with cash on the
+    ' payment screen, on the delivery screen as Vendas opens it
+    Private Shared Function PedidoPeloTelefone(ByRef total As String, ByRef prompt As String) As List(Of String)
         ComCLS.FrmVenda = "Entrega"
         ' the operator's session on this terminal and the open register, as the start leaves them
         Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
@@ -73,43 +71,56 @@ Public Class EntregaTests
         Ambiente.Consulta("UPDATE [Configurações Entrega] SET [Imprimir Cupom na Expedição] = 1")
         ' the payment screen: Enter on the empty value fills the amount due, Enter adds it in cash,
         ' Enter on the pick-up box ends it
-        Dim total As String = ""
+        Dim devido As String = ""
         Dim pagamento As New Timer With {.Interval = 300}
         AddHandler pagamento.Tick, Sub()
                                        For Each p In Application.OpenForms.OfType(Of Frm_Vendas_Entrega_Pagamento_2)().Where(Function(f) f.Visible).ToList()
                                            pagamento.Stop()
                                            Dim adiciona = GetType(Frm_Vendas_Entrega_Pagamento_2).GetMethod("AdicionaPgtoGrid", Tela.Flags)
                                            adiciona.Invoke(p, Nothing)
-                                           total = CType(Tela.Membro(p, "txtValor"), Control).Text
+                                           devido = CType(Tela.Membro(p, "txtValor"), Control).Text
                                            adiciona.Invoke(p, Nothing)
                                            GetType(Frm_Vendas_Entrega_Pagamento_2).GetMethod("FinalizaPgtoEntrega", Tela.Flags).Invoke(p, {False})
                                        Next
                                    End Sub
         pagamento.Start()
-        Dim prompt As String = ""
+        Dim fim As String = ""
         Dim mensagens = Tela.Abre(Of FRM_Vendas_Entrega)(Sub() FuncoesDados.FrmVendaEntrega(Nothing, False),
             Sub(t)
-                Dim digita = Sub(texto As String)
-                                 If texto IsNot Nothing Then CType(Tela.Membro(t, "txtInputDado"), Control).Text = texto
-                                 t.AnalisaEnter(False)
-                                 Application.DoEvents()
-                             End Sub
                 Try
                     Dim ate = Date.Now.AddSeconds(20)
                     While CType(Tela.Membro(t, "lblOperacoes"), Control).Text <> "Telefone" AndAlso Date.Now < ate
                         Application.DoEvents()
                         Threading.Thread.Sleep(50)
                     End While
-                    digita("1133339901")    ' the customer
-                    digita("999011")        ' code
-                    digita(Nothing)         ' quantity 1
-                    digita(Nothing)         ' ends the order: the payment screen
-                    prompt = CType(Tela.Membro(t, "lblOperacoes"), Control).Text
+                    Digita(t, "1133339901")    ' the customer
+                    Digita(t, "999011")        ' code
+                    Digita(t, Nothing)         ' quantity 1
+                    Digita(t, Nothing)         ' ends the order: the payment screen
+                    fim = CType(Tela.Membro(t, "lblOperacoes"), Control).Text
                 Finally
                     t.GetType().GetField("AllowClose", Tela.Flags).SetValue(t, True)
                 End Try
             End Sub)
         pagamento.Dispose()
+        total = devido
+        prompt = fim
+        Return mensagens
+    End Function
+
+    ' the prompt's Enter, as the operator presses it on the delivery screen
+    Private Shared Sub Digita(ByVal t As FRM_Vendas_Entrega, ByVal texto As String)
+        If texto IsNot Nothing Then CType(Tela.Membro(t, "txtInputDado"), Control).Text = texto
+        t.AnalisaEnter(False)
+        Application.DoEvents()
+    End Sub
+
+    ' J-054-77: the phone order is saved under the delivery table with the customer's
+    ' neighbourhood fee, its bill holds the fee, and it waits on the delivery map
+    <Fact>
+    Public Sub PedidoGravadoComTaxaDoBairro()
+        Dim total As String = "", prompt As String = ""
+        Dim mensagens = PedidoPeloTelefone(total, prompt)
         ' 25,00 and the fee of 4,50
         Assert.True(total = "29,50", total & ": " & String.Join(" / ", mensagens))
         Assert.Equal("Telefone", prompt)
