@@ -50,27 +50,3 @@ AS
 -- the card payments the TEF DLL made for one sale, in the order they were made
 SELECT * FROM [PagamentoTefDll] WHERE [GuidVenda] = @GuidVenda ORDER BY [NumeroDocumento]
 GO
-CREATE PROCEDURE [Mapa_Entrega_Pedidos]
-@Loja int = NULL,
-@Cliente int = 0
-AS
--- the delivery map of the smaller screen: the closed delivery orders waiting under the delivery
--- table -8888 (one row per order, with its customer, times and driver), for one customer when
--- @Cliente is not 0
-SELECT M.[Nº Cupom Entrega], MAX(ISNULL(C.[Telefone], M.[telefone])) AS [Telefone], MAX(ISNULL(C.[Nome Cliente], M.[Nome Cliente])) AS [Nome Cliente],
-MAX(C.[Endereço]) AS [Endereço], MIN(M.[Data/Hora]) AS [Data Entrega], DATEDIFF(minute, MIN(M.[Data/Hora]), GETDATE()) AS [Minutos],
-MAX(M.[Horário Saída]) AS [Horário Saída], MAX(ISNULL(M.[Horario Previsto], M.[Data/Hora])) AS [Previsao], MAX(M.[Nome Funcionário]) AS [Nome Funcionário],
-MAX(M.[Código Cliente]) AS [Código Cliente], MAX(CAST(ISNULL(M.[Retirada Balcão], 0) AS int)) AS [Retirada Balcão]
-FROM [Movimentação] M LEFT JOIN [Clientes] C ON C.[Código Cliente] = M.[Código Cliente] AND C.[Loja] = @Loja
-WHERE M.[Nº Cupom Entrega] IS NOT NULL AND M.[Mesa] = -8888 AND ISNULL(M.[loja], @Loja) = @Loja AND (ISNULL(@Cliente, 0) = 0 OR M.[Código Cliente] = @Cliente)
-GROUP BY M.[Nº Cupom Entrega]
-ORDER BY M.[Nº Cupom Entrega]
-GO
-CREATE PROCEDURE [Mapa_Entrega_Produtos]
-@Pedido int = NULL
-AS
--- the items of one delivery order on the smaller screen's map
-SELECT [Código Produto], [Nome Produto], [Quantidade], ([Quantidade] * [Preço]) AS [Valor Total], [Observação], [Contador Inteiros]
-FROM [Movimentação] WHERE [Nº Cupom Entrega] = @Pedido AND [Mesa] = -8888
-ORDER BY [Contador Inteiros]
-GO
