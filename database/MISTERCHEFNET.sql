@@ -436,10 +436,13 @@ CREATE TABLE [Caixa] (
 [Telefone] varchar(20) NULL,
 [Nome Cheque] varchar(100) NULL,
 [RG] varchar(20) NULL,
-[GuidNfe] varchar(50) NULL
+[GuidNfe] varchar(50) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] varchar(100) NULL
 )
 GO
 CREATE TABLE [Caixa Local] (
+[Último Apagado] bit NULL DEFAULT 0,
 [Nº Cupom] int NULL,
 [tipo pagamento] varchar(100) NULL,
 [Loja] int NULL,
@@ -580,19 +583,51 @@ CREATE TABLE [Cartoes Gerados] (
 [Código Cliente] int NULL,
 [Loja Cliente] decimal(18,4) NULL,
 [Limite] decimal(18,4) NULL,
-[Passou Portaria] bit NULL DEFAULT 0
+[Passou Portaria] bit NULL DEFAULT 0,
+[RG] varchar(20) NULL,
+[Nascimento] datetime NULL,
+[VIP] bit NULL DEFAULT 0,
+[Liberado] bit NULL DEFAULT 0,
+[Ativado] bit NULL DEFAULT 0,
+[DDD] varchar(20) NULL,
+[Telefone] varchar(20) NULL,
+[Atualizado] bit NULL DEFAULT 0,
+[Data Atualização] datetime NULL,
+[Operador] varchar(100) NULL,
+[Terminal] int NULL,
+[Maior18] bit NULL DEFAULT 0,
+[Evento] varchar(100) NULL,
+[Promotor] varchar(100) NULL
 )
 GO
 CREATE TABLE [Cartões Ocorrencias] (
 [Data Caixa] datetime NULL,
-[Loja] int NULL
+[Loja] int NULL,
+[Nº Caixa] int NULL,
+[Operação] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Cartão] decimal(18,4) NULL,
+[Limite] decimal(18,4) NULL,
+[Novo Limite] decimal(18,4) NULL,
+[Consumação] decimal(18,4) NULL,
+[Nova Consumação] decimal(18,4) NULL,
+[Data/Hora] datetime NULL
 )
 GO
 CREATE TABLE [Cartões Ocorrencias Local] (
 [Nº Fechamento] int NULL,
 [Nº Caixa] int NULL,
 [Gravar em moviment] bit NULL DEFAULT 0,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Loja] int NULL,
+[Operação] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Cartão] decimal(18,4) NULL,
+[Limite] decimal(18,4) NULL,
+[Novo Limite] decimal(18,4) NULL,
+[Consumação] decimal(18,4) NULL,
+[Nova Consumação] decimal(18,4) NULL,
+[Data/Hora] datetime NULL
 )
 GO
 CREATE TABLE [Cartões Pagos] (
@@ -605,7 +640,12 @@ CREATE TABLE [Cartões Pagos] (
 [Periodo] varchar(100) NULL,
 [Período] varchar(100) NULL,
 [Nº Cupom] int NULL,
-[Nº Caixa] int NULL
+[Nº Caixa] int NULL,
+[Nome Cliente] varchar(100) NULL,
+[RG] varchar(20) NULL,
+[Data/Hora] datetime NULL,
+[Telefone] varchar(20) NULL,
+[GuidVenda] varchar(50) NULL
 )
 GO
 CREATE TABLE [Cartões Pagos Local] (
@@ -635,7 +675,8 @@ CREATE TABLE [cep] (
 [Operador] varchar(100) NULL,
 [Mapa] bit NULL DEFAULT 0,
 [IBGE UF] varchar(2) NULL,
-[IBGE Cidade] varchar(100) NULL
+[IBGE Cidade] varchar(100) NULL,
+[Contador] int IDENTITY(1,1) NOT NULL
 )
 GO
 CREATE TABLE [CFOP] (
@@ -665,8 +706,8 @@ CREATE TABLE [Clientes] (
 [Nº Cartão] varchar(100) NULL,
 [Código Segurança Cartão] varchar(100) NULL,
 [Validade Cartão] varchar(100) NULL,
-[Tipo Midia] int NULL,
-[Tipo Moradia] int NULL,
+[Tipo Midia] varchar(100) NULL,
+[Tipo Moradia] varchar(100) NULL,
 [Contador CEP] int NULL,
 [Data Atualização] datetime NULL,
 [Homem] bit NULL DEFAULT 0,
@@ -682,12 +723,12 @@ CREATE TABLE [Clientes] (
 [Cliente] varchar(100) NULL,
 [Novo] bit NULL DEFAULT 0,
 [Pontos] varchar(100) NULL,
-[Tipo] int NULL,
+[Tipo] varchar(100) NULL,
 [Código Externo] int NULL,
 [Caixa] int NULL,
 [C] varchar(100) NULL,
 [Conta Corrente Assinada] varchar(100) NULL,
-[Mala Direta] varchar(100) NULL,
+[Mala Direta] bit NULL DEFAULT 0,
 [Última Visita] datetime NULL,
 [Visitas] varchar(100) NULL,
 [Pontos Acumulados] varchar(100) NULL,
@@ -921,7 +962,24 @@ CREATE TABLE [Comissões Local] (
 [Nº Cupom] int NULL,
 [Data Caixa] datetime NULL,
 [Nº Caixa] int NULL,
-[Loja] int NULL
+[Loja] int NULL,
+[Data/Hora] datetime NULL,
+[Operador] varchar(100) NULL,
+[Período] varchar(100) NULL,
+[Retirada] bit NULL DEFAULT 0,
+[Valor Base] decimal(18,4) NULL,
+[Tempo Combinado] int NULL,
+[Tempo Entrega] int NULL,
+[Tempo Total Entrega] decimal(18,4) NULL,
+[Tempo Preparo] int NULL,
+[Retirada Balcão] bit NULL DEFAULT 0,
+[Loja Cliente] int NULL,
+[Código Cliente] int NULL,
+[Exportar Live] bit NULL DEFAULT 0,
+[GuidNfe] varchar(50) NULL,
+[GuidVenda] varchar(50) NULL,
+[Comissão Serviço] bit NULL DEFAULT 0,
+[ComissaoAgenteTuristico] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Composições] (
@@ -1096,6 +1154,16 @@ CREATE TABLE [Conciliação de Caixa] (
 [Tipo Pagamento] varchar(100) NULL,
 [Valor Apurado Original] decimal(18,4) NULL,
 [Data Vencimento] datetime NULL,
+[Código Conta] int NULL,
+[Operador] varchar(100) NULL,
+[Credor] varchar(100) NULL,
+[Plano Contas 1] varchar(100) NULL,
+[Plano Contas 2] varchar(100) NULL,
+[Cartão] bit NULL DEFAULT 0,
+[Ticket] bit NULL DEFAULT 0,
+[Local] bit NULL DEFAULT 0,
+[Agência] varchar(100) NULL,
+[Cancelamento Pedido Venda] bit NULL DEFAULT 0,
 CONSTRAINT [PK_Conciliação de Caixa] PRIMARY KEY ([Controle])
 )
 GO
@@ -1786,7 +1854,8 @@ GO
 CREATE TABLE [Configurações Usuarios] (
 [Codigo] float NULL DEFAULT 0,
 [Operador] varchar(100) NULL,
-[Caixa] int NULL DEFAULT 0
+[Caixa] int NULL DEFAULT 0,
+[Data Atualização] datetime NULL
 )
 GO
 CREATE TABLE [Configurações Vendas] (
@@ -2037,6 +2106,10 @@ CREATE TABLE [Conta Corrente Assinada] (
 [Telefone_Comercial] varchar(20) NULL,
 [Tipo_Pessoa] int NULL,
 [CONTROLE] int IDENTITY(1,1) NOT NULL,
+[Operador Delete] varchar(100) NULL,
+[Data Delete] datetime NULL,
+[Motivo Delete] varchar(255) NULL,
+[Exportar Live] bit NULL DEFAULT 0,
 CONSTRAINT [PK_Conta Corrente Assinada] PRIMARY KEY ([CONTROLE])
 )
 GO
@@ -2134,7 +2207,10 @@ CREATE TABLE [Contas Canceladas] (
 [Mesa] int NULL,
 [Operador] varchar(100) NULL,
 [Motivo] varchar(255) NULL,
-[Valor] decimal(18,4) NULL
+[Valor] decimal(18,4) NULL,
+[Período] varchar(100) NULL,
+[Nº Caixa] int NULL,
+[Automatico] bit NULL
 )
 GO
 CREATE TABLE [Contas Canceladas Local] (
@@ -2145,6 +2221,8 @@ CREATE TABLE [Contas Canceladas Local] (
 )
 GO
 CREATE TABLE [Contas Fechadas] (
+[Serie Nota Fiscal] varchar(100) NULL,
+[Subserie Nota Fiscal] varchar(100) NULL,
 [Nº Cupom] int NULL,
 [ValorDescontoCombo] decimal(18,4) NULL,
 [Mesa] int NULL,
@@ -2165,7 +2243,8 @@ CREATE TABLE [Contas Fechadas] (
 [Loja Cliente] int NULL,
 [Validador Desconto] varchar(100) NULL,
 [Taxa Entrega] decimal(18,4) NULL,
-[ValorDescontoFidelidade] decimal(18,4) NULL
+[ValorDescontoFidelidade] decimal(18,4) NULL,
+[Imprimir] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Contas Financeiras] (
@@ -2197,14 +2276,33 @@ CREATE TABLE [Contas Reimpressas] (
 [Data Caixa] datetime NULL,
 [Data/Hora Reimpressão] datetime NULL,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Nº Cupom] int NULL,
+[Mesa] int NULL,
+[Operador] varchar(100) NULL,
+[Período] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
+[Valor] decimal(18,4) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Contas Reimpressas Local] (
 [Nº Fechamento] int NULL,
 [Nº Caixa] int NULL,
 [Gravar em moviment] bit NULL DEFAULT 0,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Nº Cupom] int NULL,
+[Mesa] int NULL,
+[Operador] varchar(100) NULL,
+[Período] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
+[Valor] decimal(18,4) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] int NULL,
+[Data/Hora Reimpressão] datetime NULL,
+[Código Loja] int NULL
 )
 GO
 CREATE TABLE [Contra Vales Emitidos] (
@@ -2265,7 +2363,19 @@ CREATE TABLE [ControleRemessaDebitoAutomatico] (
 [DigitoConvenio] varchar(100) NULL,
 [RemessaGerada] decimal(18,4) NULL,
 [DataGeracao] datetime NULL,
-[Operador] varchar(100) NULL
+[Operador] varchar(100) NULL,
+[ID] int IDENTITY(1,1) NOT NULL,
+[CodigoLoja] int NULL,
+[TipoTaxa] int NULL,
+[ValorBruto] decimal(18,4) NULL,
+[ValorTaxa] decimal(18,4) NULL,
+[DataInicial] datetime NULL,
+[DataFinal] datetime NULL,
+[DataVencimento] datetime NULL,
+[Agencia] varchar(20) NULL,
+[ContaCorrente] varchar(20) NULL,
+[IdBackupArquivoRemessa] int NULL,
+[CodigoContaFinanceira] int NULL
 )
 GO
 CREATE TABLE [Corporation Status] (
@@ -2296,6 +2406,7 @@ CREATE TABLE [Cotação de Preços] (
 [Responsável] nvarchar(100) NULL,
 [Preço Compra] money NULL,
 [Unidade Compra] nvarchar(50) NULL,
+[Cotação Loja] bit NULL DEFAULT 0,
 [qtde_produto] decimal(18,4) NULL,
 CONSTRAINT [PK_Cotação de Preços] PRIMARY KEY ([Controle])
 )
@@ -2384,7 +2495,19 @@ CREATE TABLE [Descontos] (
 [Código Validador] int NULL,
 [Cortesia] bit NULL DEFAULT 0,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Telefone] varchar(20) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] int NULL,
+[Cartão] bit NULL DEFAULT 0,
+[Cupom Fidelidade] varchar(100) NULL,
+[Exportar Live] bit NULL DEFAULT 0,
+[GuidNfe] varchar(50) NULL,
+[GuidVenda] varchar(50) NULL,
+[Fidelidade] bit NULL DEFAULT 0,
+[Validador] varchar(100) NULL,
+[Valor Desconto Combo] decimal(18,4) NULL,
+[Valor Desconto Fidelidade] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Descontos Local] (
@@ -2395,7 +2518,27 @@ CREATE TABLE [Descontos Local] (
 [Nº Caixa] int NULL,
 [Loja] int NULL,
 [Valor Desconto] decimal(18,4) NULL,
-[Código Validador] int NULL
+[Código Validador] int NULL,
+[Data Operação] datetime NULL,
+[Operador] varchar(100) NULL,
+[Valor Total] decimal(18,4) NULL,
+[Número Pessoas] int NULL,
+[Período] varchar(100) NULL,
+[Mesa] int NULL,
+[Motivo] varchar(255) NULL,
+[Setor] varchar(100) NULL,
+[Telefone] varchar(20) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] int NULL,
+[Cartão] bit NULL DEFAULT 0,
+[Cupom Fidelidade] varchar(100) NULL,
+[Exportar Live] bit NULL DEFAULT 0,
+[GuidNfe] varchar(50) NULL,
+[GuidVenda] varchar(50) NULL,
+[Fidelidade] bit NULL DEFAULT 0,
+[Validador] varchar(100) NULL,
+[Valor Desconto Combo] decimal(18,4) NULL,
+[Valor Desconto Fidelidade] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Descontos Subgrupos] (
@@ -2409,7 +2552,8 @@ CREATE TABLE [Descontos Tipos] (
 [Nome Desconto] varchar(100) NULL,
 [Reais] varchar(100) NULL,
 [Valor Desconto] decimal(18,4) NULL,
-[Operador] varchar(100) NULL
+[Operador] varchar(100) NULL,
+[Data Atualização] datetime NULL
 )
 GO
 CREATE TABLE [Desperdicio] (
@@ -2420,7 +2564,9 @@ CREATE TABLE [Desperdicio] (
 [Operador] varchar(100) NULL,
 [CodigoLoja] int NULL,
 [STATUS] int NULL,
-[DataAtualizacao] datetime NULL
+[DataAtualizacao] datetime NULL,
+[Tela] varchar(100) NULL,
+[NumeroTerminal] int NULL
 )
 GO
 CREATE TABLE [Diferenças de Caixa] (
@@ -2447,17 +2593,23 @@ CREATE TABLE [Divide Cupom] (
 [Código Pagamento] int NULL,
 [Tipo Cartão] int NULL,
 [Tipo Pagamento] int NULL,
+[NFD] varchar(100) NULL,
+[Nome Pagamento] varchar(100) NULL,
+[Valor Acréscimo] decimal(18,4) NULL,
+[Total Conta] decimal(18,4) NULL,
 CONSTRAINT [PK_Divide Cupom] PRIMARY KEY ([Contador])
 )
 GO
 CREATE TABLE [Divide Cupom CPF CNPJ] (
 [Mesa] int NULL,
-[Inteiro] varchar(100) NULL
+[Inteiro] varchar(100) NULL,
+[CPFCNPJ] varchar(20) NULL
 )
 GO
 CREATE TABLE [ECF Aliquotas] (
+[INDICE] int NULL,
 [VALOR] decimal(18,4) NULL,
-[TIPO] int NULL
+[TIPO] varchar(1) NULL
 )
 GO
 CREATE TABLE [ECF Item Log] (
@@ -2488,14 +2640,8 @@ CREATE TABLE [ECF Item Log] (
 [COFINS_TIPO_CALCULO] decimal(18,4) NULL,
 [Nº ECF] int NULL,
 [Nº Caixa] int NULL,
-[INICIANDO] varchar(100) NULL,
-[TRANSAÇÃO] varchar(100) NULL,
-[INCLUINDO] varchar(100) NULL,
-[O] varchar(100) NULL,
 [VALOR] decimal(18,4) NULL,
-[DO] varchar(100) NULL,
 [ACRESCIMO] decimal(18,4) NULL,
-[ITEM] int NULL,
 [DESCONTO] decimal(18,4) NULL,
 [CST] varchar(100) NULL,
 [Nome Item] varchar(100) NULL,
@@ -2532,27 +2678,52 @@ CREATE TABLE [ECF Item Log Local] (
 [CCF] int NULL,
 [Nº ECF] int NULL,
 [Nº Caixa] int NULL,
-[INICIANDO] varchar(100) NULL,
-[TRANSAÇÃO] varchar(100) NULL,
-[INCLUINDO] varchar(100) NULL,
-[O] varchar(100) NULL,
 [VALOR] decimal(18,4) NULL,
-[DO] varchar(100) NULL,
 [ACRESCIMO] decimal(18,4) NULL,
-[ITEM] int NULL,
 [DESCONTO] decimal(18,4) NULL,
-[DESFAZENDO] varchar(100) NULL,
-[QUE] varchar(100) NULL,
-[FOI] varchar(100) NULL,
-[REALIZADO] varchar(100) NULL,
-[ANTERIORMENTE] varchar(100) NULL,
-[CURSOR_OBJECTS] varchar(100) NULL,
 [CST] varchar(100) NULL,
 [Nome Item] varchar(100) NULL,
 [Unidade] varchar(100) NULL,
-[TIPO_EMISSAO] datetime NULL,
+[TIPO_EMISSAO] int NULL,
 [MovimentaEstoque] decimal(18,4) NULL,
-[GuidNfe] varchar(50) NULL
+[GuidNfe] varchar(50) NULL,
+[Quantidade Cancelada] decimal(18,4) NULL,
+[Valor Cancelado] decimal(18,4) NULL,
+[Cancelamento Acrescimo] decimal(18,4) NULL,
+[Decimal Quantidade] int NULL,
+[Decimal Valor] int NULL,
+[Data Hora Venda] datetime NULL,
+[NF-e] bit NULL DEFAULT 0,
+[CST_PIS] varchar(10) NULL,
+[PIS_TIPO_CALCULO] varchar(20) NULL,
+[PIS_VALOR] decimal(18,4) NULL,
+[PIS] decimal(18,4) NULL,
+[TIPO_ITEM] varchar(10) NULL,
+[CST_COFINS] varchar(10) NULL,
+[COFINS_TIPO_CALCULO] varchar(20) NULL,
+[COFINS_VALOR] decimal(18,4) NULL,
+[COFINS] decimal(18,4) NULL,
+[RED_BASE_ICMS] decimal(18,4) NULL,
+[CSOSN] bit NULL DEFAULT 0,
+[BC_ICMSST_Entrada] decimal(18,4) NULL,
+[Valor_ICMSST_Entrada] decimal(18,4) NULL,
+[Cod_Fornecedor_ST] int NULL,
+[NF_Fornec_ST] varchar(100) NULL,
+[Serie_NF_ST] varchar(20) NULL,
+[Frete] decimal(18,4) NULL,
+[Seguro] decimal(18,4) NULL,
+[BaseCalculoICMS] decimal(18,4) NULL,
+[BaseCalculoFinalICMS] decimal(18,4) NULL,
+[ValorICMS] decimal(18,4) NULL,
+[AliquotaCredito] decimal(18,4) NULL,
+[CreditoICMS] decimal(18,4) NULL,
+[BaseCalcCOFINS] decimal(18,4) NULL,
+[ValorCOFINS] decimal(18,4) NULL,
+[ValorPIS] decimal(18,4) NULL,
+[BaseCalculoPIS] decimal(18,4) NULL,
+[NFCe] bit NULL DEFAULT 0,
+[GuidVenda] varchar(50) NULL,
+[SAT] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [ECF Log] (
@@ -2573,21 +2744,6 @@ CREATE TABLE [ECF Log] (
 [Nº ECF] int NULL,
 [Suprimento] bit NULL DEFAULT 0,
 [Acrescimo Subtotal] decimal(18,4) NULL,
-[ALTERANDO] varchar(100) NULL,
-[O] varchar(100) NULL,
-[Nº] varchar(100) NULL,
-[SERIE] varchar(50) NULL,
-[DO] varchar(100) NULL,
-[ECF] varchar(100) NULL,
-[ITEM] int NULL,
-[PARA] varchar(100) NULL,
-[NÃO] varchar(100) NULL,
-[CONSTAR] varchar(100) NULL,
-[NO] varchar(100) NULL,
-[SPED] varchar(100) NULL,
-[ESTE] varchar(100) NULL,
-[INICIANDO] varchar(100) NULL,
-[TRANSAÇÃO] varchar(100) NULL,
 [SUBTOTAL DOCUMENTO] decimal(18,4) NULL,
 [DESCONTO SUBTOTAL] decimal(18,4) NULL,
 [CPF/CNPJ] varchar(20) NULL,
@@ -2633,6 +2789,10 @@ CREATE TABLE [ECF Log] (
 [Aliquota] decimal(18,4) NULL,
 [BaseCalculoFinalICMS] decimal(18,4) NULL,
 [ValorICMS] decimal(18,4) NULL,
+[BCICMS] decimal(18,4) NULL,
+[ValorCOFINS] decimal(18,4) NULL,
+[codigo_cliente] int NULL,
+[Data/Hora Emissao] datetime NULL,
 [PER REDUCAO BC ICMS] decimal(18,4) NULL,
 [AliquotaCredito] decimal(18,4) NULL,
 [CreditoICMS] decimal(18,4) NULL,
@@ -2666,21 +2826,6 @@ CREATE TABLE [ECF Log Local] (
 [Nº ECF] int NULL,
 [Suprimento] bit NULL DEFAULT 0,
 [Acrescimo Subtotal] decimal(18,4) NULL,
-[ALTERANDO] varchar(100) NULL,
-[O] varchar(100) NULL,
-[Nº] varchar(100) NULL,
-[SERIE] varchar(50) NULL,
-[DO] varchar(100) NULL,
-[ECF] varchar(100) NULL,
-[ITEM] int NULL,
-[PARA] varchar(100) NULL,
-[NÃO] varchar(100) NULL,
-[CONSTAR] varchar(100) NULL,
-[NO] varchar(100) NULL,
-[SPED] varchar(100) NULL,
-[ESTE] varchar(100) NULL,
-[INICIANDO] varchar(100) NULL,
-[TRANSAÇÃO] varchar(100) NULL,
 [SUBTOTAL DOCUMENTO] decimal(18,4) NULL,
 [DESCONTO SUBTOTAL] decimal(18,4) NULL,
 [Data/Hora Emissao] datetime NULL,
@@ -2694,7 +2839,7 @@ CREATE TABLE [ECF Log Local] (
 [chaveCFe] varchar(255) NULL,
 [BCICMS] decimal(18,4) NULL,
 [Frete] decimal(18,4) NULL,
-[Cod_Inf_Compl] int NULL,
+[Cod_Inf_Compl] varchar(max) NULL,
 [Desc_Obs_Vinculada] varchar(100) NULL,
 [codigo_cliente] int NULL,
 [codigo_fornecedor] int NULL,
@@ -2711,16 +2856,16 @@ CREATE TABLE [ECF Log Local] (
 [NFechamento] varchar(100) NULL,
 [NomeAdquirente] varchar(100) NULL,
 [nomeSetorVenda] varchar(100) NULL,
-[OrdemAplicacaoDesconto_Acrescimo] decimal(18,4) NULL,
+[OrdemAplicacaoDesconto_Acrescimo] varchar(10) NULL,
 [Período] varchar(100) NULL,
 [Protocolo_NFe] varchar(100) NULL,
 [Seguro] varchar(100) NULL,
 [Sangria] decimal(18,4) NULL,
 [SimboloReferente] varchar(100) NULL,
 [TaxaServico] decimal(18,4) NULL,
-[Tipo_Emissao] datetime NULL,
-[TipoAcrescimo] int NULL,
-[TipoDesconto] int NULL,
+[Tipo_Emissao] int NULL,
+[TipoAcrescimo] varchar(10) NULL,
+[TipoDesconto] varchar(10) NULL,
 [ValorCOFINS] decimal(18,4) NULL,
 [ValorICMS] decimal(18,4) NULL,
 [ValorPIS] decimal(18,4) NULL,
@@ -2735,7 +2880,9 @@ CREATE TABLE [ECF Log Local] (
 [Cortesia] varchar(100) NULL,
 [Nº Cupom] int NULL,
 [Data Caixa] datetime NULL,
-[Loja] int NULL
+[Loja] int NULL,
+[InfoComplementar] text NULL,
+[SAT] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [ECFs] (
@@ -2751,10 +2898,11 @@ CREATE TABLE [ECFs] (
 [Numero ECF] int NULL,
 [modelo ecf] varchar(100) NULL,
 [marca ecf] varchar(100) NULL,
-[tipo ecf] int NULL,
-[versao do sb] int NULL,
+[tipo ecf] varchar(20) NULL,
+[versao do sb] varchar(20) NULL,
 [l] varchar(100) NULL,
-[Simbolo Referente] varchar(100) NULL
+[Simbolo Referente] varchar(100) NULL,
+[CNIEE] varchar(20) NULL
 )
 GO
 CREATE TABLE [ECFs em Uso] (
@@ -3088,7 +3236,15 @@ GO
 CREATE TABLE [EstoqueCOFINS] (
 [DataExclusao] datetime NULL,
 [OperadorExclusao] varchar(100) NULL,
-[LOJA] int NULL
+[LOJA] int NULL,
+[Guid] varchar(50) NULL,
+[Código Produto] float NULL,
+[CST_COFINS] varchar(100) NULL,
+[COFINS] decimal(18,4) NULL,
+[COFINS_VALOR] decimal(18,4) NULL,
+[COFINS_TIPO_CALCULO] varchar(100) NULL,
+[DataInclusao] datetime NULL,
+[OperadorInclusao] varchar(100) NULL
 )
 GO
 CREATE TABLE [EstoqueFornecedores] (
@@ -3117,7 +3273,15 @@ GO
 CREATE TABLE [EstoquePIS] (
 [DataExclusao] datetime NULL,
 [OperadorExclusao] varchar(100) NULL,
-[LOJA] int NULL
+[LOJA] int NULL,
+[Guid] varchar(50) NULL,
+[Código Produto] float NULL,
+[CST_PIS] varchar(100) NULL,
+[PIS] decimal(18,4) NULL,
+[PIS_valor] decimal(18,4) NULL,
+[PIS_Tipo_Calculo] varchar(100) NULL,
+[DataInclusao] datetime NULL,
+[OperadorInclusao] varchar(100) NULL
 )
 GO
 CREATE TABLE [FaseConsumoMesa] (
@@ -3231,7 +3395,8 @@ CREATE TABLE [Fechamentos Recebidos] (
 [Loja] int NULL,
 [Data Caixa] datetime NULL,
 [Nº Fechamento 2] int NULL,
-[Período] varchar(100) NULL
+[Período] varchar(100) NULL,
+[Tabela] varchar(100) NULL
 )
 GO
 CREATE TABLE [FidelidadeMensagemSaldo] (
@@ -3273,7 +3438,18 @@ CREATE TABLE [Folha_Inventario] (
 [inventariado] bit NULL DEFAULT 0,
 [Código Produto] float NULL,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[preco] decimal(18,4) NULL,
+[preco_medio] decimal(18,4) NULL,
+[saldo_inicial] decimal(18,4) NULL,
+[venda] decimal(18,4) NULL,
+[entrada] decimal(18,4) NULL,
+[saida_almoxarifado] decimal(18,4) NULL,
+[desperdicio] decimal(18,4) NULL,
+[saida_transferencia_loja] decimal(18,4) NULL,
+[entrada_transferencia_loja] decimal(18,4) NULL,
+[inventario] decimal(18,4) NULL,
+[data_atualizacao] datetime NULL
 )
 GO
 CREATE TABLE [folha_Inventario_Local] (
@@ -3363,6 +3539,8 @@ CREATE TABLE [Funcionários] (
 [Loja] int NULL,
 [Nome Funcionário] varchar(100) NULL,
 [Tablita Atual] decimal(18,4) NULL,
+[Tablita Início] decimal(18,4) NULL,
+[Tablita Fim] decimal(18,4) NULL,
 [Senha] varchar(100) NULL,
 [Comissão] varchar(100) NULL,
 [Repique] varchar(100) NULL,
@@ -3419,6 +3597,8 @@ CREATE TABLE [Funcionarios Cadastro Telas] (
 )
 GO
 CREATE TABLE [G-ECF Ativo] (
+[Data Movimento] datetime NULL,
+[Nome PC] varchar(100) NULL,
 [Loja] int NULL
 )
 GO
@@ -3444,7 +3624,7 @@ CREATE TABLE [G-ECF Comandos] (
 )
 GO
 CREATE TABLE [G-ECF Configurações] (
-[Porta ECF] int NULL DEFAULT 0,
+[Porta ECF] varchar(100) NULL DEFAULT 0,
 [Série Ecf] varchar(100) NULL,
 [CNPJ_ECF] varchar(20) NULL,
 [Modelo ECF] varchar(100) NULL,
@@ -3526,7 +3706,13 @@ CREATE TABLE [Giro de Mesas] (
 [Faturamento] varchar(100) NULL,
 [Data Caixa] datetime NULL,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Loja] int NULL,
+[Período] varchar(100) NULL,
+[Nº Caixa] int NULL,
+[Nº Cupom] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0,
+[GuidVenda] varchar(50) NULL
 )
 GO
 CREATE TABLE [Grupo Subgrupo] (
@@ -3673,7 +3859,16 @@ CREATE TABLE [Inventario] (
 [Quantidade Estoque] decimal(18,4) NULL,
 [Quantidade Atual] decimal(18,4) NULL,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Operação] varchar(100) NULL,
+[Data Operação] datetime NULL
+)
+GO
+-- the inventory numbers handed out, each to the request (GUID) that asked for it
+CREATE TABLE [Inventario Numeros] (
+[Código Inventario] int IDENTITY(1,1) NOT NULL,
+[Guid] varchar(50) NULL,
+[Data] datetime NULL
 )
 GO
 CREATE TABLE [Inventario Local] (
@@ -3698,11 +3893,22 @@ CREATE TABLE [Inventario Pendente] (
 [Un Compra] varchar(100) NULL,
 [Motivo] varchar(255) NULL,
 [Código Estoque] decimal(18,4) NULL,
-[Diferença] decimal(18,4) NULL
+[Diferença] decimal(18,4) NULL,
+[Operação] varchar(100) NULL,
+[Data Operação] datetime NULL
 )
 GO
 CREATE TABLE [INVETARIO_SPED] (
-[Loja] int NULL
+[Loja] int NULL,
+[Data_Referencia] datetime NULL,
+[Código Produto] float NULL,
+[Nome Produto] varchar(100) NULL,
+[Unidade] varchar(100) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Valor Unitario] decimal(18,4) NULL,
+[Nº Caixa] int NULL,
+[Nº Fechamento] int NULL,
+[Gravar em moviment] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Invetario_SPED_Auxiliar] (
@@ -3717,7 +3923,8 @@ CREATE TABLE [itenshappyhour] (
 [CodProdutoHappyHour] int NULL,
 [QTDDISPONIVEL] decimal(18,4) NULL,
 [QtdOriginal] decimal(18,4) NULL,
-[codloja] int NULL
+[codloja] int NULL,
+[CodProdutoPai] int NULL
 )
 GO
 CREATE TABLE [Live Status] (
@@ -3784,7 +3991,45 @@ CREATE TABLE [Livros Fiscais] (
 [Contador Z Final] int NULL,
 CONSTRAINT [PK_Livros Fiscais] PRIMARY KEY ([Contador]),
 [Operador] varchar(100) NULL,
-[Manual] bit NULL DEFAULT 0
+[Manual] bit NULL DEFAULT 0,
+[Soma Reducoes] varchar(20) NULL,
+[tg inicial] decimal(18,4) NULL,
+[Valor Contabil] decimal(18,4) NULL,
+[Isento] decimal(18,4) NULL,
+[Nao Tributado] decimal(18,4) NULL,
+[ISS] decimal(18,4) NULL,
+[Cancelamentos] decimal(18,4) NULL,
+[Base Tributada] decimal(18,4) NULL,
+[Base Retencao 1] decimal(18,4) NULL,
+[Base Retencao 2] decimal(18,4) NULL,
+[Base Retencao 3] decimal(18,4) NULL,
+[Aliquota 1] decimal(18,4) NULL,
+[Aliquota 2] decimal(18,4) NULL,
+[Aliquota 3] decimal(18,4) NULL,
+[Aliquota 4] decimal(18,4) NULL,
+[Aliquota 5] decimal(18,4) NULL,
+[Aliquota 6] decimal(18,4) NULL,
+[Aliquota 7] decimal(18,4) NULL,
+[Aliquota 8] decimal(18,4) NULL,
+[Valor ICMS 1] decimal(18,4) NULL,
+[Valor ICMS 2] decimal(18,4) NULL,
+[Valor ICMS 3] decimal(18,4) NULL,
+[Valor ICMS 4] decimal(18,4) NULL,
+[Valor ICMS 5] decimal(18,4) NULL,
+[Valor ICMS 6] decimal(18,4) NULL,
+[Valor ICMS 7] decimal(18,4) NULL,
+[Valor ICMS 8] decimal(18,4) NULL,
+[Base ICMS 1] decimal(18,4) NULL,
+[Base ICMS 2] decimal(18,4) NULL,
+[Base ICMS 3] decimal(18,4) NULL,
+[Base ICMS 4] decimal(18,4) NULL,
+[Base ICMS 5] decimal(18,4) NULL,
+[Base ICMS 6] decimal(18,4) NULL,
+[Base ICMS 7] decimal(18,4) NULL,
+[Base ICMS 8] decimal(18,4) NULL,
+[Lista Impressao Anterior] bit NULL DEFAULT 0,
+[Restaurante] bit NULL DEFAULT 0,
+[SelfService] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Livros Fiscais Local] (
@@ -3838,7 +4083,7 @@ CREATE TABLE [Lojas] (
 [Marcado] bit NULL DEFAULT 0,
 [Código] int NULL,
 [propria] bit NULL DEFAULT 0,
-[IBGE Estado] decimal(18,4) NULL,
+[IBGE Estado] int NULL,
 [usa_fli] bit NULL DEFAULT 0,
 [CRC_Contador] varchar(100) NULL,
 [ID_MODELOLOJA] varchar(50) NULL,
@@ -3850,7 +4095,6 @@ CREATE TABLE [Lojas] (
 [Periodo] varchar(100) NULL,
 [DataVencimento] datetime NULL,
 [ControleRemessaDebitoAutomatico] decimal(18,4) NULL,
-[RemessaGerada] varchar(100) NULL,
 [UF] varchar(2) NULL,
 [loja_usuario] varchar(100) NULL,
 [Total Taxas] decimal(18,4) NULL,
@@ -3901,10 +4145,10 @@ CREATE TABLE [Mapa Resumo] (
 [Venda Bruta] varchar(100) NULL,
 [Data/Hora Instalacao SB] datetime NULL,
 [MF Adicional] varchar(100) NULL,
-[Tipo ECF] int NULL,
+[Tipo ECF] varchar(100) NULL,
 [Marca ECF] varchar(100) NULL,
 [Modelo ECF] varchar(100) NULL,
-[Versao do SB] int NULL,
+[Versao do SB] varchar(100) NULL,
 [Nº Ordem Usuario] int NULL,
 [Data/Hora Emissao Z] datetime NULL,
 [Totalizador Geral] decimal(18,4) NULL,
@@ -3925,22 +4169,22 @@ CREATE TABLE [Mapa Resumo] (
 [TP 14] varchar(100) NULL,
 [TP 15] varchar(100) NULL,
 [TP 16] varchar(100) NULL,
-[Tipo TP 01] int NULL,
-[Tipo TP 02] int NULL,
-[Tipo TP 03] int NULL,
-[Tipo TP 04] int NULL,
-[Tipo TP 05] int NULL,
-[Tipo TP 06] int NULL,
-[Tipo TP 07] int NULL,
-[Tipo TP 08] int NULL,
-[Tipo TP 09] int NULL,
-[Tipo TP 10] int NULL,
-[Tipo TP 11] int NULL,
-[Tipo TP 12] int NULL,
-[Tipo TP 13] int NULL,
-[Tipo TP 14] int NULL,
-[Tipo TP 15] int NULL,
-[Tipo TP 16] int NULL,
+[Tipo TP 01] varchar(10) NULL,
+[Tipo TP 02] varchar(10) NULL,
+[Tipo TP 03] varchar(10) NULL,
+[Tipo TP 04] varchar(10) NULL,
+[Tipo TP 05] varchar(10) NULL,
+[Tipo TP 06] varchar(10) NULL,
+[Tipo TP 07] varchar(10) NULL,
+[Tipo TP 08] varchar(10) NULL,
+[Tipo TP 09] varchar(10) NULL,
+[Tipo TP 10] varchar(10) NULL,
+[Tipo TP 11] varchar(10) NULL,
+[Tipo TP 12] varchar(10) NULL,
+[Tipo TP 13] varchar(10) NULL,
+[Tipo TP 14] varchar(10) NULL,
+[Tipo TP 15] varchar(10) NULL,
+[Tipo TP 16] varchar(10) NULL,
 [Base Calculo TP 01] decimal(18,4) NULL,
 [Base Calculo TP 02] decimal(18,4) NULL,
 [Base Calculo TP 03] decimal(18,4) NULL,
@@ -3976,7 +4220,7 @@ CREATE TABLE [Mapa Resumo] (
 [Totalizador de Cancelamentos de Nao Fiscais] decimal(18,4) NULL,
 [Totalizador de Descontos de Nao Fiscais] decimal(18,4) NULL,
 [Totalizador de Acrescimos de Nao Fiscais] decimal(18,4) NULL,
-[Incidencia Desconto ISSQN] decimal(18,4) NULL,
+[Incidencia Desconto ISSQN] varchar(100) NULL,
 [CNPJ] varchar(20) NULL,
 [IE] varchar(20) NULL,
 [Gravar em Moviment] bit NULL DEFAULT 0,
@@ -4003,10 +4247,10 @@ CREATE TABLE [Mapa Resumo Local] (
 [Venda Bruta] varchar(100) NULL,
 [Data/Hora Instalacao SB] datetime NULL,
 [MF Adicional] varchar(100) NULL,
-[Tipo ECF] int NULL,
+[Tipo ECF] varchar(100) NULL,
 [Marca ECF] varchar(100) NULL,
 [Modelo ECF] varchar(100) NULL,
-[Versao do SB] int NULL,
+[Versao do SB] varchar(100) NULL,
 [Nº Ordem Usuario] int NULL,
 [Data/Hora Emissao Z] datetime NULL,
 [Totalizador Geral] decimal(18,4) NULL,
@@ -4027,22 +4271,22 @@ CREATE TABLE [Mapa Resumo Local] (
 [TP 14] varchar(100) NULL,
 [TP 15] varchar(100) NULL,
 [TP 16] varchar(100) NULL,
-[Tipo TP 01] int NULL,
-[Tipo TP 02] int NULL,
-[Tipo TP 03] int NULL,
-[Tipo TP 04] int NULL,
-[Tipo TP 05] int NULL,
-[Tipo TP 06] int NULL,
-[Tipo TP 07] int NULL,
-[Tipo TP 08] int NULL,
-[Tipo TP 09] int NULL,
-[Tipo TP 10] int NULL,
-[Tipo TP 11] int NULL,
-[Tipo TP 12] int NULL,
-[Tipo TP 13] int NULL,
-[Tipo TP 14] int NULL,
-[Tipo TP 15] int NULL,
-[Tipo TP 16] int NULL,
+[Tipo TP 01] varchar(10) NULL,
+[Tipo TP 02] varchar(10) NULL,
+[Tipo TP 03] varchar(10) NULL,
+[Tipo TP 04] varchar(10) NULL,
+[Tipo TP 05] varchar(10) NULL,
+[Tipo TP 06] varchar(10) NULL,
+[Tipo TP 07] varchar(10) NULL,
+[Tipo TP 08] varchar(10) NULL,
+[Tipo TP 09] varchar(10) NULL,
+[Tipo TP 10] varchar(10) NULL,
+[Tipo TP 11] varchar(10) NULL,
+[Tipo TP 12] varchar(10) NULL,
+[Tipo TP 13] varchar(10) NULL,
+[Tipo TP 14] varchar(10) NULL,
+[Tipo TP 15] varchar(10) NULL,
+[Tipo TP 16] varchar(10) NULL,
 [Base Calculo TP 01] decimal(18,4) NULL,
 [Base Calculo TP 02] decimal(18,4) NULL,
 [Base Calculo TP 03] decimal(18,4) NULL,
@@ -4078,7 +4322,7 @@ CREATE TABLE [Mapa Resumo Local] (
 [Totalizador de Cancelamentos de Nao Fiscais] decimal(18,4) NULL,
 [Totalizador de Descontos de Nao Fiscais] decimal(18,4) NULL,
 [Totalizador de Acrescimos de Nao Fiscais] decimal(18,4) NULL,
-[Incidencia Desconto ISSQN] decimal(18,4) NULL,
+[Incidencia Desconto ISSQN] varchar(100) NULL,
 [CNPJ] varchar(20) NULL,
 [IE] varchar(20) NULL,
 [Gravar em Moviment] bit NULL DEFAULT 0,
@@ -4125,7 +4369,9 @@ CREATE TABLE [Mesas Agrupadas] (
 [Homem] varchar(100) NULL,
 [Valor Consumação] decimal(18,4) NULL,
 [Valor Consumação Homem] decimal(18,4) NULL,
-[Valor Consumação Mulher] decimal(18,4) NULL
+[Valor Consumação Mulher] decimal(18,4) NULL,
+[Operador] varchar(100) NULL,
+[Data/Hora] datetime NULL
 )
 GO
 CREATE TABLE [MIX_MODELO_LOJA] (
@@ -4133,7 +4379,10 @@ CREATE TABLE [MIX_MODELO_LOJA] (
 [CODIGO_MODELO] varchar(50) NULL,
 [Código Loja] int NULL,
 [DT_ULTIMA_ATUALIZACAO] datetime NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[ID_MIX] int NULL,
+[GRUPO] varchar(100) NULL,
+[SUBGRUPO] varchar(100) NULL
 )
 GO
 CREATE TABLE [Modelo_Loja] (
@@ -4156,6 +4405,7 @@ GO
 CREATE TABLE [Modo Preparo] (
 [Loja] int NULL,
 [Código Produto] float NULL,
+[Modo Preparo] varchar(max) NULL,
 [Não] varchar(100) NULL,
 [foi] varchar(100) NULL,
 [possível] varchar(100) NULL,
@@ -4231,6 +4481,9 @@ CREATE TABLE [Motivos Pontos Franquia] (
 )
 GO
 CREATE TABLE [Movimentação] (
+[NFCe] bit NULL DEFAULT 0,
+[SAT] bit NULL DEFAULT 0,
+[chaveCFe] varchar(255) NULL,
 [MESA] int NULL,
 [Nome Cliente] varchar(100) NULL,
 [Nº Cupom Entrega] int NULL,
@@ -4386,6 +4639,7 @@ CREATE TABLE [Movimentação] (
 [CodigoExterno] varchar(100) NULL,
 [PagoOnline] decimal(18,4) NULL,
 [IdFracao] int NULL,
+[CodigoAgenteTuristico] int NULL,
 CONSTRAINT [PK_Movimentação] PRIMARY KEY ([Contador Unico])
 )
 GO
@@ -4422,7 +4676,10 @@ CREATE TABLE [Movimentação Cofre] (
 [Código Loja] int NULL,
 [Finalizado] bit NULL DEFAULT 0,
 [Histórico] varchar(255) NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Data Caixa] datetime NULL,
+[Data Operação] datetime NULL,
+[Operador] varchar(100) NULL
 )
 GO
 CREATE TABLE [NFCeNaoProcessada] (
@@ -4800,7 +5057,7 @@ CREATE TABLE [pedido] (
 [Garçom] varchar(100) NULL,
 [Grupo] varchar(100) NULL,
 [GuidNfe] varchar(50) NULL,
-[GuidVenda] varchar(50) NULL,
+[GuidVenda] uniqueidentifier NULL,
 [Hora] datetime NULL,
 [Imposto] decimal(18,4) NULL,
 [Impresso] bit NULL DEFAULT 0,
@@ -4872,6 +5129,7 @@ CREATE TABLE [pedido] (
 [DT_CRIACAO] datetime NULL,
 [DT_ENTREGA] datetime NULL,
 [DT_RETORNO_PREVISTO] datetime NULL,
+[DT_RETORNO] datetime NULL,
 [DescontoSocioTorcedor] decimal(18,4) NULL,
 [ENT_BAIRRO] varchar(100) NULL,
 [ENT_CEP] varchar(10) NULL,
@@ -4957,7 +5215,7 @@ CREATE TABLE [pedido_item] (
 [nome produto] varchar(100) NULL,
 [StatusDevolucao] int NULL,
 [BAIXOU_ESTOQUE] bit NULL DEFAULT 0,
-[GuidVenda] varchar(50) NULL,
+[GuidVenda] uniqueidentifier NULL,
 [Local Impressão] varchar(100) NULL,
 [Nº Terminal] int NULL,
 [COD_IDENTIFICACAO] int NULL,
@@ -5054,7 +5312,7 @@ CREATE TABLE [pedido_nf] (
 [FLG_ECF] bit NULL DEFAULT 0,
 [FLG_RETIRADA] bit NULL DEFAULT 0,
 [FORMA] decimal(18,4) NULL,
-[GuidVenda] varchar(50) NULL,
+[GuidVenda] uniqueidentifier NULL,
 [ID_CLIENTE] int NULL,
 [ID_DAV] int NULL,
 [ID_LOJA] int NULL,
@@ -5094,7 +5352,8 @@ CREATE TABLE [PEDIDOITEM_IDENTIFICADOR] (
 [Código Loja] int NULL,
 [ID_PEDIDO] varchar(50) NULL,
 [DT_RETORNO] datetime NULL,
-[SEQ_ITEM_PEDIDO] int NULL
+[SEQ_ITEM_PEDIDO] int NULL,
+[GuidNfe] varchar(50) NULL
 )
 GO
 CREATE TABLE [Pedidos Cancelados] (
@@ -5113,7 +5372,17 @@ CREATE TABLE [Pedidos Cancelados] (
 [Data/Hora Exclusão] datetime NULL,
 [Numero Sequencia] int NULL,
 [Período] varchar(100) NULL,
-[Nº Cupom] int NULL
+[Nº Cupom] int NULL,
+[Data/Hora Venda] datetime NULL,
+[Comanda] int NULL,
+[Impresso] bit NULL,
+[Local Impressão] varchar(100) NULL,
+[Item Cupom] int NULL,
+[Socio Torcedor] bit NULL,
+[GuidVenda] varchar(50) NULL,
+[GuidNfe] varchar(50) NULL,
+[Nº Serie ECF] varchar(100) NULL,
+[COO] int NULL
 )
 GO
 CREATE TABLE [Pedidos Cancelados ECF] (
@@ -5123,7 +5392,9 @@ CREATE TABLE [Pedidos Cancelados ECF] (
 [Quantidade] decimal(18,4) NULL,
 [guidVenda] varchar(50) NULL,
 [Mesa] int NULL,
-[Data/Hora] datetime NULL
+[Data/Hora] datetime NULL,
+[Delivery] bit NULL,
+[Nº Cupom Entrega] int NULL
 )
 GO
 CREATE TABLE [Pedidos Cancelados Local] (
@@ -5131,7 +5402,31 @@ CREATE TABLE [Pedidos Cancelados Local] (
 [Nº Caixa] int NULL,
 [Gravar em moviment] bit NULL DEFAULT 0,
 [Operador] varchar(100) NULL,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[CÓDIGO PRODUTO] float NULL,
+[Loja] int NULL,
+[Mesa] int NULL,
+[Nome Produto] varchar(100) NULL,
+[Preço] decimal(18,4) NULL,
+[Quantidade] decimal(18,4) NULL,
+[Observação] varchar(255) NULL,
+[Garçom] int NULL,
+[Situação] varchar(100) NULL,
+[Motivo] varchar(255) NULL,
+[Data/Hora Exclusão] datetime NULL,
+[Numero Sequencia] int NULL,
+[Período] varchar(100) NULL,
+[Nº Cupom] int NULL,
+[Data/Hora Venda] datetime NULL,
+[Comanda] int NULL,
+[Impresso] bit NULL,
+[Local Impressão] varchar(100) NULL,
+[Item Cupom] int NULL,
+[Socio Torcedor] bit NULL,
+[GuidVenda] varchar(50) NULL,
+[GuidNfe] varchar(50) NULL,
+[Nº Serie ECF] varchar(100) NULL,
+[COO] int NULL
 )
 GO
 CREATE TABLE [Pedidos Compras] (
@@ -5159,7 +5454,9 @@ CREATE TABLE [Pedidos Compras] (
 [Nome Loja] varchar(100) NULL,
 [Qtde] decimal(18,4) NULL,
 [Dividido por] varchar(100) NULL,
-[Preço] decimal(18,4) NULL
+[Preço] decimal(18,4) NULL,
+[Código Fornecedor] int NULL,
+[Valor IPI] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Pedidos Compras Entregues] (
@@ -5190,21 +5487,60 @@ CREATE TABLE [Pedidos Compras Entregues] (
 [Nº] varchar(100) NULL,
 [Pedido] varchar(100) NULL,
 [CGC Fornecedor] varchar(100) NULL,
-[CGC Transportadora] int NULL,
+[CGC Transportadora] varchar(20) NULL,
 [Data Emissão] datetime NULL,
 [Estado] varchar(50) NULL,
-[Estado Transportadora] int NULL,
+[Estado Transportadora] varchar(2) NULL,
 [Frete por Conta] decimal(18,4) NULL,
 [Inscrição Estadual] varchar(20) NULL,
 [Modelo NF] varchar(100) NULL,
 [Placa Veiculo] varchar(100) NULL,
 [Serie NF] varchar(100) NULL,
-[Transportadora] int NULL
+[Transportadora] varchar(100) NULL,
+[Preço Compra] decimal(18,4) NULL,
+[ICMS Aliquota Nota] decimal(18,4) NULL,
+[Desconto] decimal(18,4) NULL,
+[Acrescimo] decimal(18,4) NULL,
+[Frete] decimal(18,4) NULL,
+[Valor ICMS] decimal(18,4) NULL,
+[Nº Terminal] int NULL,
+[Código Login] int NULL,
+[Ref Pedido] int NULL,
+[Data Vencimento] datetime NULL,
+[CFOP] varchar(10) NULL,
+[CST] varchar(10) NULL,
+[CSOSN] bit NULL,
+[Aliquota ICMS] decimal(18,4) NULL,
+[Valor IPI] decimal(18,4) NULL,
+[IPI] decimal(18,4) NULL,
+[Base Calculo ICMS] decimal(18,4) NULL,
+[Base Calculo ICMS ST] decimal(18,4) NULL,
+[ICMS ST] decimal(18,4) NULL,
+[Custo Produto] decimal(18,4) NULL,
+[Seguro] decimal(18,4) NULL,
+[Entra Estoque] bit NULL,
+[Tributo Compra] varchar(100) NULL,
+[Situação] varchar(100) NULL,
+[Modelo XML] varchar(10) NULL,
+[Chave NFe] varchar(60) NULL,
+[CST PIS] varchar(10) NULL,
+[PIS Tipo Calculo] varchar(20) NULL,
+[PIS Aliquota Percentual] decimal(18,4) NULL,
+[PIS Aliquota Valor] decimal(18,4) NULL,
+[PIS Base Calculo] decimal(18,4) NULL,
+[PIS Valor] decimal(18,4) NULL,
+[CST COFINS] varchar(10) NULL,
+[COFINS Tipo Calculo] varchar(20) NULL,
+[COFINS Aliquota Percentual] decimal(18,4) NULL,
+[COFINS Aliquota Valor] decimal(18,4) NULL,
+[COFINS Base Calculo] decimal(18,4) NULL,
+[COFINS Valor] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Pedidos Recebidos Central Entrega] (
 [Nº Cupom] int NULL,
-[Nº Cupom Central] int NULL
+[Nº Cupom Central] int NULL,
+[GuidVenda] varchar(50) NULL
 )
 GO
 CREATE TABLE [PedidosOnline] (
@@ -5434,7 +5770,7 @@ CREATE TABLE [Produto] (
 [COFINS_Tipo_Calculo_Entrada] varchar(100) NULL,
 [COFINS_Valor_Entrada] decimal(18,4) NULL,
 [COFINS_valor] decimal(18,4) NULL,
-[CSOSN] bit NULL DEFAULT 0,
+[CSOSN] varchar(10) NULL,
 [CSOSN_Entrada] bit NULL DEFAULT 0,
 [CST_COFINS] varchar(100) NULL,
 [CST_COFINS_Entrada] varchar(100) NULL,
@@ -5473,7 +5809,39 @@ CREATE TABLE [Produto] (
 [Código CST] int NULL,
 [Nome CST] varchar(100) NULL,
 [ObrigatoriedadeInformacoesFiscais] bit NULL DEFAULT 0,
-[TipoCalculoPadrao] int NULL
+[TipoCalculoPadrao] int NULL,
+[Código Adicional] int NULL,
+[Entrega] bit NULL,
+[Balcão] bit NULL,
+[Tela Venda] varchar(100) NULL,
+[Vários Cartões] bit NULL,
+[Dinheiro] bit NULL,
+[Cheque] bit NULL,
+[Cartão] bit NULL,
+[Ticket] bit NULL,
+[Contra Vale] bit NULL,
+[Serie Fiscal] varchar(100) NULL,
+[Nº do ECF] int NULL,
+[Código FLDE] int NULL,
+[Cupom Dividido] bit NULL,
+[Nº Cupom Anterior] int NULL,
+[Serie NF] varchar(10) NULL,
+[Subserie NF] varchar(10) NULL,
+[Exportado Live] bit NULL,
+[NFCe] bit NULL,
+[ValorPIS] decimal(18,4) NULL,
+[ValorCOFINS] decimal(18,4) NULL,
+[BaseCalculoPIS] decimal(18,4) NULL,
+[BaseCalculoCOFINS] decimal(18,4) NULL,
+[ValorICMS] decimal(18,4) NULL,
+[BaseCalculoICMS] decimal(18,4) NULL,
+[ValorUnitario] decimal(18,4) NULL,
+[ValorLiquido] decimal(18,4) NULL,
+[Acrescimo] decimal(18,4) NULL,
+[OfertaFidelidadeWeb] bit NULL,
+[SAT] bit NULL,
+[AcrescimoFracionado] decimal(18,4) NULL,
+[IdFracao] int NULL
 )
 GO
 CREATE TABLE [Produto Cortesia Cliente] (
@@ -5481,7 +5849,9 @@ CREATE TABLE [Produto Cortesia Cliente] (
 [Quantidade] decimal(18,4) NULL,
 [Código Cliente] int NULL,
 [Loja Cliente] decimal(18,4) NULL,
-[Entregue] bit NULL DEFAULT 0
+[Entregue] bit NULL DEFAULT 0,
+[Data Caixa] datetime NULL,
+[Operador] varchar(100) NULL
 )
 GO
 CREATE TABLE [Produto Local] (
@@ -5492,7 +5862,7 @@ CREATE TABLE [Produto Local] (
 [Local Impressão] varchar(100) NULL,
 [Nome Produto] varchar(100) NULL,
 [Preço] decimal(18,4) NULL,
-[Tributo] decimal(18,4) NULL,
+[Tributo] varchar(100) NULL,
 [Imposto] decimal(18,4) NULL,
 [Quantidade] decimal(18,4) NULL,
 [Código Cliente] int NULL,
@@ -5522,7 +5892,15 @@ CREATE TABLE [Produto Local] (
 [Observação] varchar(255) NULL,
 [Data Venda] datetime NULL,
 [Baixa de Estoque] bit NULL DEFAULT 0,
-[CodigoAgenteTuristico] int NULL
+[CodigoAgenteTuristico] int NULL,
+[Unidade] varchar(100) NULL,
+[Preço Venda] decimal(18,4) NULL,
+[Período] varchar(100) NULL,
+[Produto Composto] bit NULL,
+[Preço Compra] decimal(18,4) NULL,
+[Pesável] bit NULL,
+[Dividido por] decimal(18,4) NULL,
+[Não Exibir no Cardápio] bit NULL
 )
 GO
 CREATE TABLE [Produto Marketing] (
@@ -5538,7 +5916,8 @@ CREATE TABLE [PRODUTO_NUMIDENT] (
 [Loja] int NULL,
 [COD_IDENT] int NULL,
 [DT_ATUALIZACAO] datetime NULL,
-[ESTOQUE] decimal(18,4) NULL
+[ESTOQUE] decimal(18,4) NULL,
+[OPERADOR] varchar(100) NULL
 )
 GO
 CREATE TABLE [ProdutoHappyHour] (
@@ -5692,7 +6071,11 @@ CREATE TABLE [ProdutoHappyHour] (
 [DataTermino] datetime NULL,
 [PrecoDesconto] decimal(18,4) NULL,
 [DescontoEmPercentual] decimal(18,4) NULL,
-[LancarProximoPedido] varchar(100) NULL
+[LancarProximoPedido] varchar(100) NULL,
+[CodProdutoHappyHour] int NULL,
+[DataInicio] datetime NULL,
+[HoraInicio] varchar(10) NULL,
+[HoraTermino] varchar(10) NULL
 )
 GO
 CREATE TABLE [Promoções] (
@@ -5778,7 +6161,8 @@ CREATE TABLE [Relacionamento Financeiro] (
 [Controle Conta Financeira] int NULL,
 [Controle Conta a Pagar] int NULL,
 [Codigo Conta Financeira] int NULL,
-[Loja] int NULL
+[Loja] int NULL,
+[GUID] varchar(50) NULL
 )
 GO
 CREATE TABLE [Retorno TEF] (
@@ -5882,7 +6266,8 @@ CREATE TABLE [Status Balcao] (
 )
 GO
 CREATE TABLE [Status CE] (
-[Config Loja] int NULL
+[Config Loja] int NULL,
+[Data/Hora] datetime NULL DEFAULT GETDATE()
 )
 GO
 CREATE TABLE [Status Impressão] (
@@ -5998,7 +6383,10 @@ CREATE TABLE [terminal server] (
 GO
 CREATE TABLE [Ticket 1a1 ECF] (
 [Nº Ticket] decimal(18,4) NULL,
-[Nº Terminal] int NULL
+[Nº Terminal] int NULL,
+[Nome Produto] varchar(100) NULL,
+[Observação] varchar(255) NULL,
+[Impresso] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [Tickets] (
@@ -6063,7 +6451,7 @@ CREATE TABLE [TIPONF_CFOP] (
 [AliquotaCOFINSValor] decimal(18,4) NULL,
 [AliquotaPISPer] decimal(18,4) NULL,
 [AliquotaPISValor] decimal(18,4) NULL,
-[COD_CST] int NULL,
+[COD_CST] varchar(10) NULL,
 [CSOSN] bit NULL DEFAULT 0,
 [CST_COFINS] varchar(100) NULL,
 [CST_PIS] varchar(100) NULL,
@@ -6074,8 +6462,8 @@ CREATE TABLE [TIPONF_CFOP] (
 [MovimentaEstoque] bit NULL DEFAULT 0,
 [PrecoAUsar] decimal(18,4) NULL,
 [RealizaRecebimento] bit NULL DEFAULT 0,
-[TipoCalculoCOFINS] int NULL,
-[TipoCalculoPIS] int NULL,
+[TipoCalculoCOFINS] varchar(20) NULL,
+[TipoCalculoPIS] varchar(20) NULL,
 [TipoDoc] int NULL,
 [Tributado] bit NULL DEFAULT 0,
 [TributadoPISCOFINS] bit NULL DEFAULT 0
@@ -6147,7 +6535,10 @@ CREATE TABLE [Transferencia Estoques] (
 [Estoque] decimal(18,4) NULL,
 [E] varchar(100) NULL,
 [Código Loja] int NULL,
-[Marcar] bit NULL DEFAULT 0
+[Marcar] bit NULL DEFAULT 0,
+[Composto] bit NULL,
+[Motivo Desperdicio] varchar(255) NULL,
+[Operador Desperdicio] varchar(100) NULL
 )
 GO
 CREATE TABLE [Transferencia Mesa] (
@@ -6156,7 +6547,17 @@ CREATE TABLE [Transferencia Mesa] (
 [Nome Produto] varchar(100) NULL,
 [Código Produto] float NULL,
 [Loja] int NULL,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Mesa Origem] varchar(100) NULL,
+[Mesa Destino] varchar(100) NULL,
+[Data/Hora] datetime NULL,
+[Período] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Gravar em Moviment] bit NULL,
+[Nº Caixa] int NULL,
+[Numero Sequencia] int NULL,
+[Impresso] bit NULL,
+[GuidVenda] varchar(50) NULL
 )
 GO
 CREATE TABLE [Transferencia Mesa ECF] (
@@ -6167,7 +6568,11 @@ CREATE TABLE [Transferencia Mesa ECF] (
 [Quantidade] decimal(18,4) NULL,
 [Preço] decimal(18,4) NULL,
 [Loja] int NULL,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Data/Hora] datetime NULL,
+[Período] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Numero Sequencia] int NULL
 )
 GO
 CREATE TABLE [TSNCESP0] (
@@ -6492,13 +6897,18 @@ CREATE PROCEDURE [Adicional_Insert]
 @Operador varchar(255) = NULL,
 @Atualiza_Data datetime = NULL
 AS
-INSERT INTO [Adicional] ([Código Produto], [Codigo Especial], [Loja], [Operador], [Atualiza Data]) VALUES (@Código_Produto, @Codigo_Especial, @Loja, @Operador, @Atualiza_Data)
+-- an add-on of a product, in the table the add-ons' screen deletes from
+INSERT INTO [Adicionais] ([Código Produto], [Código Adicional], [Loja], [Operador], [Data Atualização]) VALUES (@Código_Produto, @Codigo_Especial, @Loja, @Operador, @Atualiza_Data)
 GO
 CREATE PROCEDURE [Adicional_Select]
 @Codigo_Composto int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Adicional] WHERE (@Codigo_Composto IS NULL OR [Codigo Composto] = @Codigo_Composto) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the product's add-ons with the menu data the screen's list shows
+SELECT A.[Código Adicional], E.[Nome Produto], E.[Grupo], E.[Subgrupo], E.[Preço Venda], E.[Unidade], E.[Não Exibir no Cardápio]
+FROM [Adicionais] A LEFT JOIN [Estoque] E ON E.[Código Produto] = A.[Código Adicional] AND E.[Loja] = A.[Loja]
+WHERE A.[Código Produto] = @Codigo_Composto AND A.[Loja] = @Loja
+ORDER BY E.[Nome Produto]
 GO
 CREATE PROCEDURE [Area_Loja_Carrega_Grade]
 AS
@@ -6513,22 +6923,31 @@ CREATE PROCEDURE [Area_Loja_Filtra_Grade]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [Area_Loja]
+-- @Pesquisa is the search combo's caption ("Nome Área", "Descrição Área"), @BuscaRapida a LIKE pattern
+IF @Pesquisa LIKE 'Descri%'
+SELECT * FROM [Area_Loja] WHERE [Desc_Area] LIKE @BuscaRapida ORDER BY [NOME_AREA]
+ELSE
+SELECT * FROM [Area_Loja] WHERE [NOME_AREA] LIKE @BuscaRapida ORDER BY [NOME_AREA]
 GO
 CREATE PROCEDURE [Area_Loja_Inserir]
 @NOME_AREA varchar(255) = NULL,
 @Desc varchar(255) = NULL,
 @Operador varchar(255) = NULL
 AS
-INSERT INTO [Area_Loja] ([NOME_AREA], [Operador]) VALUES (@NOME_AREA, @Operador)
+-- the screen shows and selects the area by [Codigo_Area]; [Codigo] (the key of select and delete) keeps the same number
+DECLARE @Codigo int
+SELECT @Codigo = ISNULL(MAX([Codigo_Area]), 0) + 1 FROM [Area_Loja]
+INSERT INTO [Area_Loja] ([Codigo_Area], [Codigo], [NOME_AREA], [Desc_Area], [Operador], [DT_ATUALIZACAO]) VALUES (@Codigo, @Codigo, @NOME_AREA, @Desc, @Operador, GETDATE())
 GO
 CREATE PROCEDURE [Area_Loja_Seleciona_Loja]
 AS
 SELECT * FROM [Area_Loja]
 GO
 CREATE PROCEDURE [Area_Loja_Seleciona_NOME]
+@Nome varchar(255) = NULL
 AS
-SELECT * FROM [Area_Loja]
+-- the areas already registered under the name (the register refuses a second one)
+SELECT * FROM [Area_Loja] WHERE [NOME_AREA] = @Nome
 GO
 CREATE PROCEDURE [Area_Loja_Seleciona_Registro]
 @Codigo int = NULL
@@ -6541,7 +6960,7 @@ CREATE PROCEDURE [Area_Loja_Update]
 @Desc varchar(255) = NULL,
 @Operador varchar(255) = NULL
 AS
-UPDATE [Area_Loja] SET [NOME_AREA] = @NOME_AREA, [Operador] = @Operador WHERE [Codigo] = @Codigo
+UPDATE [Area_Loja] SET [NOME_AREA] = @NOME_AREA, [Desc_Area] = @Desc, [Operador] = @Operador, [DT_ATUALIZACAO] = GETDATE() WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Bairros_Carrega_Grade]
 @Loja int = 0
@@ -6613,11 +7032,14 @@ UPDATE [Bairros] SET [Bairro] = @Bairro, [Código Loja] = @CodigoLojaAtendente, 
 WHERE [Código Bairro] = @CodigoBairro
 GO
 CREATE PROCEDURE [BAIXA_ESTOQUE_COMODATO]
-@CodigoPedido varchar(255) = NULL,
+@CodigoPedido int = NULL,
 @Código_Loja int = NULL,
-@SeqItemPedido varchar(255) = NULL
+@SeqItemPedido int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+-- the returned loan (comodato) item leaves its store's stock once, then is flagged as lowered
+UPDATE [Estoque] SET [Quantidade Estoque] = ISNULL([Quantidade Estoque], 0) - (SELECT SUM(ISNULL(I.[Quantidade], 0)) FROM [pedido_item] I WHERE I.[ID_PEDIDO] = @CodigoPedido AND I.[ID_LOJA] = @Código_Loja AND I.[SEQ_ITEM_PEDIDO] = @SeqItemPedido AND ISNULL(I.[BAIXOU_ESTOQUE], 0) = 0)
+WHERE [Loja] = @Código_Loja AND [Código Produto] IN (SELECT I.[ID_PRODUTO] FROM [pedido_item] I WHERE I.[ID_PEDIDO] = @CodigoPedido AND I.[ID_LOJA] = @Código_Loja AND I.[SEQ_ITEM_PEDIDO] = @SeqItemPedido AND ISNULL(I.[BAIXOU_ESTOQUE], 0) = 0)
+UPDATE [pedido_item] SET [BAIXOU_ESTOQUE] = 1 WHERE [ID_PEDIDO] = @CodigoPedido AND [ID_LOJA] = @Código_Loja AND [SEQ_ITEM_PEDIDO] = @SeqItemPedido
 GO
 CREATE PROCEDURE [Baixa_Estoque_Seleciona_Produtos_Agrupados]
 AS
@@ -6634,26 +7056,34 @@ AS
 UPDATE [Produto Local] SET [Baixa de Estoque] = 1 WHERE [Código Produto] = @Comando AND ISNULL([Nº Terminal], 0) = ISNULL(@Terminal, 0) AND ISNULL([Local Impressão], '') = ISNULL(@Impressão, '')
 GO
 CREATE PROCEDURE [Balcao_Pendente_Carrega_Grade]
-@Then varchar(255) = NULL
 AS
-SELECT * FROM [Balcao Pendente]
+-- one row per pending counter sale: its coupon and the name it was left under
+SELECT DISTINCT [Nº Cupom Balcão], [Nome Balcão Pendente] FROM [Balcao Pendente] ORDER BY [Nº Cupom Balcão]
 GO
 CREATE PROCEDURE [Balcao_Pendente_Carrega_Grade_Produtos]
-@arz_Numero_Cupom decimal(18,4) = NULL
+@NumeroCupom int = NULL
 AS
-SELECT * FROM [Balcao Pendente]
+SELECT [Contador Inteiros], [Código Produto], [Nome Produto], [Quantidade], [Preço], ISNULL([Quantidade], 0) * ISNULL([Preço], 0) AS [Valor Total]
+FROM [Balcao Pendente] WHERE [Nº Cupom Balcão] = @NumeroCupom ORDER BY [Contador Inteiros]
 GO
 CREATE PROCEDURE [Balcao_Pendente_Filtra_Grade]
-@Tipo_Busca int = NULL,
-@Busca_Input varchar(255) = NULL,
-@TipoBusca bit = NULL
+@Pesquisa varchar(255) = NULL,
+@BuscaRapida varchar(255) = NULL,
+@PorNome bit = NULL
 AS
-SELECT * FROM [Balcao Pendente]
+-- @PorNome 1: @BuscaRapida is a LIKE pattern of the name; 0: the coupon number as typed
+-- unused: @Pesquisa (the search combo's caption; @PorNome says the same)
+IF @PorNome = 1
+SELECT DISTINCT [Nº Cupom Balcão], [Nome Balcão Pendente] FROM [Balcao Pendente] WHERE [Nome Balcão Pendente] LIKE @BuscaRapida ORDER BY [Nº Cupom Balcão]
+ELSE
+SELECT DISTINCT [Nº Cupom Balcão], [Nome Balcão Pendente] FROM [Balcao Pendente] WHERE CAST([Nº Cupom Balcão] AS varchar(20)) = @BuscaRapida ORDER BY [Nº Cupom Balcão]
 GO
 CREATE PROCEDURE [Balcao_Pendente_Seleciona_Produtos]
-@Cupom_Tela_Balcao decimal(18,4) = NULL
+@Cupom int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Balcao Pendente]
+-- unused: @Loja (the pending counter sales are the till's own, kept without a store)
+SELECT * FROM [Balcao Pendente] WHERE [Nº Cupom Balcão] = @Cupom ORDER BY [Contador Inteiros]
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Gerar_Cartao]
 @RG varchar(255) = NULL,
@@ -6669,9 +7099,9 @@ CREATE PROCEDURE [Cadastro_Portaria_Gerar_Cartao]
 @Cons_Mulher decimal(18,4) = NULL,
 @Liberado bit = NULL,
 @Telefone varchar(255) = NULL,
-@p14 bit = NULL,
+@Atualizado bit = NULL,
 @DDD varchar(255) = NULL,
-@p16 datetime = NULL,
+@DataAtualizacao datetime = NULL,
 @Operador varchar(255) = NULL,
 @Terminal_Numero int = NULL,
 @Consumacao1 decimal(18,4) = NULL,
@@ -6679,25 +7109,31 @@ CREATE PROCEDURE [Cadastro_Portaria_Gerar_Cartao]
 @Pre_Pago bit = NULL,
 @Maior18 bit = NULL
 AS
-SELECT * FROM [Cadastro Portaria] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente)
+-- the door registers the card it hands out; @Consumacao1 is the consumption of the card holder's sex
+INSERT INTO [Cartoes Gerados] ([RG], [Cartão], [Nome Cliente], [Nascimento], [Homem], [Limite], [Código Cliente], [VIP], [consumação], [Valor Consumação Homem], [Valor Consumação Mulher], [Liberado], [Telefone], [Atualizado], [DDD], [Data Atualização], [Operador], [Terminal], [Valor Consumação], [Loja Cliente], [Pre Pago], [Maior18], [Passou Portaria])
+VALUES (@RG, @Cartao, @Nome, @Nascimento, @Homem, @Limite, @Código_Cliente, @VIP, @Consumacao, @Cons_Homem, @Cons_Mulher, @Liberado, @Telefone, @Atualizado, @DDD, @DataAtualizacao, @Operador, @Terminal_Numero, @Consumacao1, @Lj_Cliente, @Pre_Pago, @Maior18, 1)
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Inserir_Cliente]
 @Nome varchar(255) = NULL,
 @Operador varchar(255) = NULL,
 @DDD varchar(255) = NULL,
 @Telefone varchar(255) = NULL,
-@Formata_Texto_Dados_Minusculo varchar(255) = NULL,
+@Email varchar(255) = NULL,
 @RG varchar(255) = NULL,
 @Data_Nascimento datetime = NULL,
 @Mala_Direta bit = NULL,
 @Homem bit = NULL,
 @Loja int = NULL,
-@p11 datetime = NULL,
-@p12 decimal(18,4) = NULL,
-@Gid int = NULL,
-@p14 bit = NULL
+@UltimaVisita datetime = NULL,
+@Visitas decimal(18,4) = NULL,
+@Gid varchar(50) = NULL,
+@Deletado bit = NULL
 AS
-INSERT INTO [Cadastro Portaria] ([Nome], [Operador], [DDD], [Telefone], [Formata Texto Dados Minusculo], [RG], [Data Nascimento], [Mala Direta], [Homem], [Loja], [Gid]) VALUES (@Nome, @Operador, @DDD, @Telefone, @Formata_Texto_Dados_Minusculo, @RG, @Data_Nascimento, @Mala_Direta, @Homem, @Loja, @Gid)
+-- the customer the door registers; Clientes_Seleciona_Registro_GUID finds it again by @Gid
+DECLARE @Codigo int
+SELECT @Codigo = ISNULL(MAX([Código Cliente]), 0) + 1 FROM [Clientes] WHERE [Loja] = @Loja
+INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Operador], [DDD], [Telefone], [Email], [RG], [Data Nascimento], [Mala Direta], [Homem], [Loja], [Última Visita], [Visitas], [GUID], [Deletado], [Data Atualização])
+VALUES (@Codigo, @Nome, @Operador, @DDD, @Telefone, @Email, @RG, @Data_Nascimento, @Mala_Direta, @Homem, @Loja, @UltimaVisita, @Visitas, @Gid, @Deletado, GETDATE())
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Cliente]
 @Campo_BD varchar(255) = NULL,
@@ -6729,32 +7165,34 @@ CREATE PROCEDURE [Cadastro_Portaria_Update_Cartao_Gerado]
 @Ativado bit = NULL,
 @DDD varchar(255) = NULL,
 @Telefone varchar(255) = NULL,
-@p11 bit = NULL,
-@p12 datetime = NULL,
+@Atualizado bit = NULL,
+@DataAtualizacao datetime = NULL,
 @Operador varchar(255) = NULL,
 @Terminal_Numero int = NULL,
 @Consumacao1 decimal(18,4) = NULL,
 @Lj_Cliente decimal(18,4) = NULL,
 @Maior18 bit = NULL
 AS
-UPDATE [Cadastro Portaria] SET [Cartao] = @Cartao, [RG] = @RG, [Nome] = @Nome, [Nascimento] = @Nascimento, [Homem] = @Homem, [VIP] = @VIP, [Ativado] = @Ativado, [DDD] = @DDD, [Telefone] = @Telefone, [Operador] = @Operador, [Terminal Numero] = @Terminal_Numero, [Consumacao1] = @Consumacao1, [Lj Cliente] = @Lj_Cliente, [Maior18] = @Maior18 WHERE [Código Cliente] = @Código_Cliente
+UPDATE [Cartoes Gerados] SET [RG] = @RG, [Nome Cliente] = @Nome, [Nascimento] = @Nascimento, [Homem] = @Homem, [Código Cliente] = @Código_Cliente, [VIP] = @VIP, [Ativado] = @Ativado, [DDD] = @DDD, [Telefone] = @Telefone, [Atualizado] = @Atualizado, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Terminal] = @Terminal_Numero, [Valor Consumação] = @Consumacao1, [Loja Cliente] = @Lj_Cliente, [Maior18] = @Maior18
+WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Update_Cliente]
 @Nome varchar(255) = NULL,
-@p2 datetime = NULL,
+@DataAtualizacao datetime = NULL,
 @Operador varchar(255) = NULL,
 @DDD varchar(255) = NULL,
 @Telefone varchar(255) = NULL,
-@Formata_Texto_Dados_Minusculo varchar(255) = NULL,
+@Email varchar(255) = NULL,
 @RG varchar(255) = NULL,
 @Data_Nascimento datetime = NULL,
-@p9 datetime = NULL,
-@p10 decimal(18,4) = NULL,
-@Codigo float = NULL,
+@UltimaVisita datetime = NULL,
+@Visitas decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL,
 @Novo bit = NULL
 AS
-UPDATE [Cadastro Portaria] SET [Nome] = @Nome, [Operador] = @Operador, [DDD] = @DDD, [Telefone] = @Telefone, [Formata Texto Dados Minusculo] = @Formata_Texto_Dados_Minusculo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Novo] = @Novo WHERE [Codigo] = @Codigo AND [Loja] = @Loja
+UPDATE [Clientes] SET [Nome Cliente] = @Nome, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [DDD] = @DDD, [Telefone] = @Telefone, [Email] = @Email, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Última Visita] = @UltimaVisita, [Visitas] = @Visitas, [Novo] = @Novo
+WHERE [Código Cliente] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Verifica_Fidelidade]
 AS
@@ -6775,15 +7213,24 @@ DELETE FROM [Cadastro Ruas] WHERE [Contador] = @Contador
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Filtra_Grade_Numero]
 @Pesquisa varchar(255) = NULL,
-@Busca_Rapida varchar(255) = NULL
+@Busca_Rapida decimal(18,4) = NULL
 AS
-SELECT * FROM [Cadastro Ruas]
+-- the only numeric criterion of the street register's search is the delivery fee
+-- unused: @Pesquisa (always "Taxa de Entrega")
+SELECT * FROM [Cadastro Ruas] WHERE [Taxa de Entrega] = @Busca_Rapida ORDER BY [NOME_RUA]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Filtra_Grade_Texto]
 @Pesquisa varchar(255) = NULL,
 @Busca_Rapida varchar(255) = NULL
 AS
+-- @Pesquisa is the search combo's caption (CEP, Bairro, Observação, Rua, Tipo), @Busca_Rapida a LIKE pattern
 SELECT * FROM [Cadastro Ruas]
+WHERE (@Pesquisa = 'CEP' AND [CEP] LIKE @Busca_Rapida)
+OR (@Pesquisa = 'Bairro' AND [BAIRRO] LIKE @Busca_Rapida)
+OR (@Pesquisa LIKE 'Observa%' AND [Observação] LIKE @Busca_Rapida)
+OR (@Pesquisa = 'Rua' AND [NOME_RUA] LIKE @Busca_Rapida)
+OR (@Pesquisa = 'Tipo' AND [TIPO] LIKE @Busca_Rapida)
+ORDER BY [NOME_RUA]
 GO
 CREATE PROCEDURE [Cadastro_Ruas_Inserir_Registro]
 @Bairro varchar(100) = NULL,
@@ -6910,31 +7357,33 @@ DELETE FROM [Cartões Pagos] WHERE [Cartão] = @Cartão AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cartoes_Pagos_Inserir]
 @Cartão decimal(18,4) = NULL,
-@Caixa decimal(18,4) = NULL,
-@Cupom decimal(18,4) = NULL,
+@Caixa int = NULL,
+@Cupom int = NULL,
 @NomeCliente varchar(255) = NULL,
 @RG varchar(255) = NULL,
 @DataHora datetime = NULL,
-@Homem2 bit = NULL,
 @Homem bit = NULL,
+@Consumacao bit = NULL,
 @Valor_Consumação decimal(18,4) = NULL,
 @Data_Caixa datetime = NULL,
 @Loja int = NULL,
 @Telefone varchar(255) = NULL,
 @Período varchar(255) = NULL,
-@guidVendaGravar varchar(255) = NULL
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [Cartões Pagos] ([Cartão], [Homem], [Valor Consumação], [Data Caixa], [Loja], [Período]) VALUES (@Cartão, @Homem, @Valor_Consumação, @Data_Caixa, @Loja, @Período)
+-- @Homem is the card holder's sex, @Consumacao whether the card charges a consumption
+INSERT INTO [Cartões Pagos] ([Cartão], [Nº Caixa], [Nº Cupom], [Nome Cliente], [RG], [Data/Hora], [Homem], [Consumação], [Valor Consumação], [Data Caixa], [Loja], [Telefone], [Período], [GuidVenda])
+VALUES (@Cartão, @Caixa, @Cupom, @NomeCliente, @RG, @DataHora, @Homem, @Consumacao, @Valor_Consumação, @Data_Caixa, @Loja, @Telefone, @Período, @GuidVenda)
 GO
 CREATE PROCEDURE [CEP_Busca_Index]
-@Contador varchar(255) = NULL
+@Contador int = NULL
 AS
-SELECT * FROM [cep]
+SELECT * FROM [cep] WHERE [Contador] = @Contador
 GO
 CREATE PROCEDURE [CEPBusca]
-@nomeProc varchar(255) = NULL
+@CEP varchar(20) = NULL
 AS
-SELECT * FROM [cep]
+SELECT * FROM [cep] WHERE [cep] = @CEP
 GO
 CREATE PROCEDURE [CFOP_Carrega_Grade]
 AS
@@ -6949,16 +7398,20 @@ CREATE PROCEDURE [CFOP_Filtra_Grade]
 @Pesquisa varchar(255) = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [CFOP]
+-- @Pesquisa is the search combo's caption: "Código CFOP" (the code as typed) or "Nome CFOP" (a LIKE pattern)
+IF @Pesquisa LIKE 'Nome%'
+SELECT * FROM [CFOP] WHERE [Nome CFOP] LIKE @BuscaRapida ORDER BY [Código CFOP]
+ELSE
+SELECT * FROM [CFOP] WHERE [Código CFOP] = @BuscaRapida ORDER BY [Código CFOP]
 GO
 CREATE PROCEDURE [CFOP_Inserir_Registro]
 @Código_CFOP varchar(255) = NULL,
 @Nome_CFOP varchar(255) = NULL,
-@p3 varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
 @Operador varchar(255) = NULL,
 @FinalidadeNFe decimal(18,4) = NULL
 AS
-INSERT INTO [CFOP] ([Código CFOP], [Nome CFOP], [Operador], [FinalidadeNFe]) VALUES (@Código_CFOP, @Nome_CFOP, @Operador, @FinalidadeNFe)
+INSERT INTO [CFOP] ([Código CFOP], [Nome CFOP], [Data Atualização], [Operador], [FinalidadeNFe]) VALUES (@Código_CFOP, @Nome_CFOP, @DataAtualizacao, @Operador, @FinalidadeNFe)
 GO
 CREATE PROCEDURE [CFOP_Seleciona_Registro]
 @Código_CFOP varchar(255) = NULL
@@ -6968,34 +7421,39 @@ GO
 CREATE PROCEDURE [CFOP_Update_Registro]
 @Código_CFOP varchar(255) = NULL,
 @Nome_CFOP varchar(255) = NULL,
-@p3 varchar(255) = NULL,
+@DataAtualizacao datetime = NULL,
 @Operador varchar(255) = NULL,
 @FinalidadeNFe decimal(18,4) = NULL
 AS
-UPDATE [CFOP] SET [Nome CFOP] = @Nome_CFOP, [Operador] = @Operador, [FinalidadeNFe] = @FinalidadeNFe WHERE [Código CFOP] = @Código_CFOP
+UPDATE [CFOP] SET [Nome CFOP] = @Nome_CFOP, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [FinalidadeNFe] = @FinalidadeNFe WHERE [Código CFOP] = @Código_CFOP
 GO
 CREATE PROCEDURE [CFOPInterestadual_Carrega_Grade]
 AS
 SELECT * FROM [CFOP]
 GO
 CREATE PROCEDURE [CFOPInterestadual_Filtra_Grade]
-@p1 decimal(18,4) = NULL,
+@PorNome int = NULL,
 @BuscaRapida varchar(255) = NULL
 AS
-SELECT * FROM [CFOP]
+-- @PorNome 0: the state CFOP's code as typed; 1: a LIKE pattern of its name
+SELECT C.[Código CFOP], C.[Nome CFOP], C.[CodigoCFOPInterestadual], I.[Nome CFOP] AS [NomeCFOPInterestadual]
+FROM [CFOP] C LEFT JOIN [CFOP] I ON I.[Código CFOP] = C.[CodigoCFOPInterestadual]
+WHERE (@PorNome = 0 AND C.[Código CFOP] = @BuscaRapida) OR (@PorNome = 1 AND C.[Nome CFOP] LIKE @BuscaRapida)
+ORDER BY C.[Código CFOP]
 GO
 CREATE PROCEDURE [Clientes_Bloqueia_Pendura]
-@Cliente varchar(255) = NULL,
-@p2 bit = NULL,
-@Loja int = NULL,
-@Loja2 decimal(18,4) = NULL
+@Cliente int = NULL,
+@Bloqueado bit = NULL,
+@Loja int = NULL
 AS
-UPDATE [Clientes] SET [Cliente] = @Cliente WHERE [Loja] = @Loja
+-- @Bloqueado 0 lifts the customer's block on signed (pendura) accounts
+UPDATE [Clientes] SET [Não aceitar Pendura] = @Bloqueado WHERE [Código Cliente] = @Cliente AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Clientes_Carrega_Bairro]
-@p1 decimal(18,4) = NULL
+@Loja int = 0
 AS
-SELECT * FROM [Clientes]
+-- @Loja 0: the neighbourhoods of every store
+SELECT DISTINCT [Bairro] FROM [Bairros] WHERE [Bairro] IS NOT NULL AND (ISNULL(@Loja, 0) = 0 OR [Código Loja] = @Loja) ORDER BY [Bairro]
 GO
 CREATE PROCEDURE [Clientes_Carrega_Grade]
 @LojaPesquisa int = 0,
@@ -7029,7 +7487,8 @@ CREATE PROCEDURE [Clientes_Delete_Registro]
 @DataDel datetime = NULL,
 @Operador varchar(255) = NULL
 AS
-DELETE FROM [Clientes] WHERE [Codigo] = @Codigo AND [Loja] = @Loja AND [Deletado] = @Deletado AND [Operador] = @Operador
+-- the customer is kept, flagged as deleted, with when and by whom
+UPDATE [Clientes] SET [Deletado] = @Deletado, [Data Delete] = @DataDel, [Operador Delete] = @Operador WHERE [Código Cliente] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Clientes_Destinatario_Carrega_Grade]
 @criterio_1 int = NULL,
@@ -7051,10 +7510,12 @@ OR (@criterio_1 = 4 AND CAST([Código Cliente] AS varchar(20)) = @BuscaRapida_2)
 ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Clientes_Endereco_Consulta]
-@Código_Cliente int = NULL,
-@CodigoCliente decimal(18,4) = NULL
+@LojaCliente int = NULL,
+@CodigoCliente int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente)
+-- the delivery address of the customer, in the columns the address list shows
+SELECT [Código] AS [Id], [CEP], [Endereço] AS [Endereco], [Numero], [Complemento], [Estado] AS [UF], [Bairro], [Cidade], [IBGE_Municipio] AS [IbgeMunicipio], [IBGE UF] AS [IbgeUF]
+FROM [Clientes] WHERE [Código Cliente] = @CodigoCliente AND [Loja] = @LojaCliente
 GO
 CREATE PROCEDURE [Clientes_Filtra_Grade_Codigo]
 @Pesquisa varchar(100) = NULL,
@@ -7189,77 +7650,54 @@ AS
 INSERT INTO [Clientes] ([Nome Cliente], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDD], [Telefone], [Fax], [Email], [RG], [CPF], [Cartão de Crédito], [Nº Cartão], [Cheque Sem Fundo], [Data Nascimento], [Tipo], [Mala Direta], [Observação], [Fidelidade], [Homem], [Não aceitar Pendura], [Taxa Entrega], [www], [Desconto], [Limite], [Loja], [CGC], [Inscricao_Estadual], [GUID], [CodigoExterno], [Observacao Bloqueia], [Deletado], [Cliente Especial], [Texto Sugestão], [Código Segurança Cartão], [Validade Cartão], [Tipo Midia], [Tipo Moradia], [Contador CEP], [Atualizado], [Novo], [CNPJ Empresa], [Nome Empresa], [Código Setor Empresa], [Nome Setor Empresa], [Código Tipo Funcionário], [Nome Tipo Funcionário], [Codigo], [Numero Cracha], [IBGE_Municipio], [IBGE UF], [Numero], [Complemento], [Codigo_Regiao], [Contato_Comercial], [DDD_Celular], [DDD_FAX], [DDD_Comercial], [Telefone_comercial], [Email_Alternativo], [Tipo_Pessoa], [Telefone_Celular], [FidelidadeWeb], [SolicitarCPFNota], [CpfNoCupomFiscalFidelidade], [NomeTimeFutebol]) VALUES (@Nome_Cliente_1, @Operador_2, @Endereco_3, @Bairro_4, @Cidade_5, @Estado_6, @CEP_7, @DDD_8, @Telefone_9, @Fax_10, @Email_11, @RG_12, @CPF_13, @Cartao_Credito_14, @Nº_Cartao_15, @Cheque_Sem_Fundo_16, @Data_Nascimento_17, @Tipo_18, @Mala_Direta_19, @Observacao_20, @Fidelidade_21, @Homem_22, @Nao_Aceitar_Pendura_23, @Taxa_Entraga_24, @www_25, @Desconto_26, @Limite_27, @Loja_28, @CGC_29, @Inscricao_Estadual_30, @GUID_31, @Codigo_Externo_32, @Observacao_Bloqueia_33, @Deletado_34, @ClienteEspecial_35, @TextoSugestao_36, @Codigo_Seguranca_Cartao_37, @Validade_Cartao_38, @Tipo_Midia_39, @Tipo_Moradia_40, @Contador_CEP_41, @Atualizado_42, @Novo_43, @CNPJ_Empresa_44, @Nome_Empresa_45, @Código_Setor_Empresa_46, @Nome_Setor_Empresa_47, @Código_Tipo_Funcionário_48, @Nome_Tipo_Funcionário_49, @Codigo_0, @Numero_Cracha_50, @IBGE_Municipio_51, @IBGE_UF_52, @Numero_53, @Complemento_54, @CodigoRegiao_55, @ContatoComercial_56, @DDDCelular_57, @DDDFax_58, @DDDComercial_59, @TelefoneComercial_60, @Emailalternativo_61, @TipoPessoa_62, @TelefoneCelular_63, @FidelidadeWeb_64, @SolicitarCPFNota_65, @CpfNoCupomFiscalFidelidade_66, @NomeTimeFutebol_67)
 GO
 CREATE PROCEDURE [Clientes_Inserir_Registro_Ferramentas]
-@drSQL2Col varchar(255) = NULL,
-@drSQL2Col2 varchar(255) = NULL,
-@C_Texto varchar(255) = NULL,
-@FERRAMENTAS varchar(255) = NULL,
-@drSQL2Col3 varchar(255) = NULL,
-@drSQL2Col4 varchar(255) = NULL,
-@drSQL2Col5 varchar(255) = NULL,
-@drSQL2Col6 varchar(255) = NULL,
-@C_Texto2 varchar(255) = NULL,
-@C_Texto3 varchar(255) = NULL,
-@Retorno1 varchar(255) = NULL,
-@C_Texto4 varchar(255) = NULL,
-@C_Texto5 varchar(255) = NULL,
-@drSQL2Col7 varchar(255) = NULL,
-@C_Texto6 varchar(255) = NULL,
-@drSQL2Col8 varchar(255) = NULL,
-@C_Texto7 varchar(255) = NULL,
-@drSQL2Col9 varchar(255) = NULL,
-@C_Texto8 varchar(255) = NULL,
-@C_Texto9 varchar(255) = NULL,
-@drSQL2Col10 varchar(255) = NULL,
-@C_Texto10 varchar(255) = NULL,
-@drSQL2Col11 varchar(255) = NULL,
-@C_Texto11 varchar(255) = NULL,
-@drSQL2Col12 varchar(255) = NULL,
-@C_Texto12 varchar(255) = NULL,
-@C_Texto13 varchar(255) = NULL,
-@C_Texto14 varchar(255) = NULL,
-@C_Texto15 varchar(255) = NULL,
-@C_Texto16 varchar(255) = NULL,
-@p31 bit = NULL,
-@p32 varchar(255) = NULL,
-@Retorno12 varchar(255) = NULL,
-@p34 bit = NULL,
-@drSQL2Col13 varchar(255) = NULL,
-@drSQL2Col14 varchar(255) = NULL,
-@drSQL2Col15 varchar(255) = NULL,
-@C_Texto17 varchar(255) = NULL,
-@p39 bit = NULL,
-@p40 bit = NULL,
-@p41 bit = NULL,
-@p42 bit = NULL,
-@p43 bit = NULL,
-@Retorno13 decimal(18,4) = NULL,
-@p45 varchar(255) = NULL,
-@p46 decimal(18,4) = NULL,
-@C_Texto18 varchar(255) = NULL,
-@p48 decimal(18,4) = NULL,
-@p49 decimal(18,4) = NULL,
-@drSQL2Col16 varchar(255) = NULL,
+@Codigo int = NULL,
+@Nome_Cliente varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@Endereco varchar(255) = NULL,
+@Bairro varchar(255) = NULL,
+@Cidade varchar(255) = NULL,
+@Estado varchar(255) = NULL,
+@CEP varchar(255) = NULL,
+@DDD varchar(255) = NULL,
+@Telefone varchar(255) = NULL,
+@Fax varchar(255) = NULL,
+@Email varchar(255) = NULL,
+@RG varchar(255) = NULL,
+@CPF varchar(255) = NULL,
+@Cartao_Credito varchar(255) = NULL,
+@Nº_Cartao varchar(255) = NULL,
+@Cheque_Sem_Fundo bit = NULL,
+@Data_Nascimento datetime = NULL,
+@Tipo varchar(255) = NULL,
+@Mala_Direta bit = NULL,
+@Observacao varchar(255) = NULL,
+@Fidelidade bit = NULL,
+@Homem bit = NULL,
+@Nao_Aceitar_Pendura bit = NULL,
+@Taxa_Entrega decimal(18,4) = NULL,
+@www varchar(255) = NULL,
+@Desconto decimal(18,4) = NULL,
+@Limite decimal(18,4) = NULL,
 @Loja int = NULL,
-@drSQL2Col17 varchar(255) = NULL,
-@C_Texto19 varchar(255) = NULL,
-@drSQL2Col18 varchar(255) = NULL,
-@C_Texto20 varchar(255) = NULL,
-@NewGuid varchar(255) = NULL,
-@drSQL2Col19 varchar(255) = NULL,
-@C_Texto21 varchar(255) = NULL,
-@C_Texto22 varchar(255) = NULL,
-@p60 bit = NULL,
-@drSQL2Col20 varchar(255) = NULL,
+@CGC varchar(255) = NULL,
+@Inscricao_Estadual varchar(255) = NULL,
+@GUID varchar(50) = NULL,
+@Codigo_Externo int = NULL,
+@Observacao_Bloqueia varchar(255) = NULL,
+@Deletado bit = NULL,
 @Data_Atualização datetime = NULL
 AS
-INSERT INTO [Clientes] ([Loja], [Data Atualização]) VALUES (@Loja, @Data_Atualização)
+-- a customer imported by the tools program (from another system's register), in the order of Clientes_Inserir_Registro after its code
+INSERT INTO [Clientes] ([Código Cliente], [Codigo], [Nome Cliente], [Operador], [Endereço], [Bairro], [Cidade], [Estado], [CEP], [DDD], [Telefone], [Fax], [Email], [RG], [CPF], [Cartão de Crédito], [Nº Cartão], [Cheque Sem Fundo], [Data Nascimento], [Tipo], [Mala Direta], [Observação], [Fidelidade], [Homem], [Não aceitar Pendura], [Taxa Entrega], [www], [Desconto], [Limite], [Loja], [CGC], [Inscricao_Estadual], [GUID], [CodigoExterno], [Observacao Bloqueia], [Deletado], [Data Atualização])
+VALUES (@Codigo, @Codigo, @Nome_Cliente, @Operador, @Endereco, @Bairro, @Cidade, @Estado, @CEP, @DDD, @Telefone, @Fax, @Email, @RG, @CPF, @Cartao_Credito, @Nº_Cartao, @Cheque_Sem_Fundo, @Data_Nascimento, @Tipo, @Mala_Direta, @Observacao, @Fidelidade, @Homem, @Nao_Aceitar_Pendura, @Taxa_Entrega, @www, @Desconto, @Limite, @Loja, @CGC, @Inscricao_Estadual, @GUID, @Codigo_Externo, @Observacao_Bloqueia, @Deletado, @Data_Atualização)
 GO
 CREATE PROCEDURE [Clientes_Liquida_Ponto]
-@Cliente varchar(255) = NULL,
-@LjCliente decimal(18,4) = NULL,
-@VariavelInputPadrao decimal(18,4) = NULL
+@Cliente int = NULL,
+@LjCliente int = NULL,
+@Pontos decimal(18,4) = NULL
 AS
-SELECT * FROM [Clientes]
+-- the customer redeems @Pontos of its loyalty points
+UPDATE [Clientes] SET [Pontos] = CAST(ISNULL([Pontos], '0') AS decimal(18,4)) - @Pontos WHERE [Código Cliente] = @Cliente AND [Loja] = @LjCliente
 GO
 CREATE PROCEDURE [Clientes_Procura_NLojas]
 AS
@@ -7283,7 +7721,7 @@ CREATE PROCEDURE [Clientes_Seleciona_Registro_GUID]
 @Gid varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Clientes] WHERE [GUID] = @Gid AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Clientes_Update_Registro]
 @Nome_Cliente varchar(255) = NULL,
@@ -7302,14 +7740,14 @@ CREATE PROCEDURE [Clientes_Update_Registro]
 @CPF varchar(255) = NULL,
 @Cartão_de_Crédito varchar(255) = NULL,
 @NumeroCartaoCredito varchar(255) = NULL,
-@Cheque_Sem_Fundo varchar(255) = NULL,
+@Cheque_Sem_Fundo bit = NULL,
 @Data_Nascimento datetime = NULL,
-@TipoCliente int = NULL,
-@Mala_Direta varchar(255) = NULL,
+@TipoCliente varchar(255) = NULL,
+@Mala_Direta bit = NULL,
 @Observação varchar(255) = NULL,
-@Fidelidade varchar(255) = NULL,
+@Fidelidade bit = NULL,
 @Homem bit = NULL,
-@Não_aceitar_Pendura varchar(255) = NULL,
+@Não_aceitar_Pendura bit = NULL,
 @Taxa_Entrega decimal(18,4) = NULL,
 @www varchar(255) = NULL,
 @Desconto decimal(18,4) = NULL,
@@ -7320,14 +7758,14 @@ CREATE PROCEDURE [Clientes_Update_Registro]
 @Código_Cliente int = NULL,
 @Loja int = NULL,
 @Observação_Bloqueio varchar(255) = NULL,
-@Cliente_Especial varchar(255) = NULL,
+@Cliente_Especial bit = NULL,
 @TextoClienteEspecial varchar(255) = NULL,
 @Código_Segurança_Cartão varchar(255) = NULL,
 @Validade_Cartão varchar(255) = NULL,
-@Tipo_Midia int = NULL,
-@Tipo_Moradia int = NULL,
+@Tipo_Midia varchar(100) = NULL,
+@Tipo_Moradia varchar(100) = NULL,
 @Contador_CEP int = NULL,
-@Config_Vendas_Checar_Importacao_Clientes bit = NULL,
+@Novo bit = NULL,
 @CNPJ_Empresa varchar(255) = NULL,
 @Nome_Empresa varchar(255) = NULL,
 @Código_Setor_Empresa int = NULL,
@@ -7335,12 +7773,27 @@ CREATE PROCEDURE [Clientes_Update_Registro]
 @Código_Tipo_Funcionário int = NULL,
 @Nome_Tipo_Funcionário varchar(255) = NULL,
 @Numero_Cracha int = NULL,
-@Cidade2 varchar(255) = NULL,
-@Estado2 varchar(255) = NULL,
-@Numerico varchar(255) = NULL,
-@Complemento varchar(255) = NULL
+@IBGE_Municipio decimal(18,4) = NULL,
+@IBGE_UF varchar(2) = NULL,
+@Numero int = NULL,
+@Complemento varchar(255) = NULL,
+@DDD_Celular varchar(20) = NULL,
+@Telefone_Celular varchar(20) = NULL,
+@DDD_Comercial varchar(20) = NULL,
+@Telefone_Comercial varchar(20) = NULL,
+@Email_Alternativo varchar(255) = NULL,
+@Codigo_Regiao int = NULL,
+@Contato_Comercial varchar(100) = NULL,
+@DDD_FAX varchar(20) = NULL,
+@Tipo_Pessoa int = NULL,
+@FidelidadeWeb bit = NULL,
+@SolicitarCPFNota int = NULL,
+@CpfNoCupomFiscalFidelidade bit = NULL,
+@NomeTimeFutebol varchar(100) = NULL
 AS
-UPDATE [Clientes] SET [Nome Cliente] = @Nome_Cliente, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [Email] = @Email, [RG] = @RG, [CPF] = @CPF, [Cartão de Crédito] = @Cartão_de_Crédito, [Cheque Sem Fundo] = @Cheque_Sem_Fundo, [Data Nascimento] = @Data_Nascimento, [TipoCliente] = @TipoCliente, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [Fidelidade] = @Fidelidade, [Homem] = @Homem, [Não aceitar Pendura] = @Não_aceitar_Pendura, [Taxa Entrega] = @Taxa_Entrega, [www] = @www, [Desconto] = @Desconto, [CNPJ] = @CNPJ, [Observação Bloqueio] = @Observação_Bloqueio, [Cliente Especial] = @Cliente_Especial, [Validade Cartão] = @Validade_Cartão, [Tipo Midia] = @Tipo_Midia, [Tipo Moradia] = @Tipo_Moradia, [CNPJ Empresa] = @CNPJ_Empresa, [Nome Empresa] = @Nome_Empresa, [Nome Setor Empresa] = @Nome_Setor_Empresa, [Nome Tipo Funcionário] = @Nome_Tipo_Funcionário, [Complemento] = @Complemento WHERE [CodigoExterno] = @CodigoExterno AND [Código Cliente] = @Código_Cliente AND [Loja] = @Loja AND [Código Segurança Cartão] = @Código_Segurança_Cartão AND [Contador CEP] = @Contador_CEP AND [Código Setor Empresa] = @Código_Setor_Empresa AND [Código Tipo Funcionário] = @Código_Tipo_Funcionário AND [Numero Cracha] = @Numero_Cracha
+-- the customer register's save, in the columns its screen reads back; @Novo (Config_Vendas_Checar_Importacao_Clientes) marks the customer for the next import check
+UPDATE [Clientes] SET [Nome Cliente] = @Nome_Cliente, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDD] = @DDD, [Telefone] = @Telefone, [Fax] = @Fax, [e-mail] = @Email, [Email] = @Email, [RG] = @RG, [CPF] = @CPF, [Cartão de Crédito] = @Cartão_de_Crédito, [Nº Cartão] = @NumeroCartaoCredito, [Cheque Sem Fundo] = @Cheque_Sem_Fundo, [Data Nascimento] = @Data_Nascimento, [Tipo] = @TipoCliente, [Mala Direta] = @Mala_Direta, [Observação] = @Observação, [Fidelidade] = @Fidelidade, [Homem] = @Homem, [Não aceitar Pendura] = @Não_aceitar_Pendura, [Taxa Entrega] = @Taxa_Entrega, [www] = @www, [Desconto] = @Desconto, [Limite] = @LimitePendura, [CGC] = @CNPJ, [Inscrição Estadual] = @IE, [Código Externo] = @CodigoExterno, [Observação Bloqueio] = @Observação_Bloqueio, [Cliente Especial] = @Cliente_Especial, [Texto Sugestão] = @TextoClienteEspecial, [Código Segurança Cartão] = @Código_Segurança_Cartão, [Validade Cartão] = @Validade_Cartão, [Tipo Midia] = @Tipo_Midia, [Tipo Moradia] = @Tipo_Moradia, [Contador CEP] = @Contador_CEP, [Novo] = @Novo, [CNPJ Empresa] = @CNPJ_Empresa, [Nome Empresa] = @Nome_Empresa, [Código Setor Empresa] = @Código_Setor_Empresa, [Nome Setor Empresa] = @Nome_Setor_Empresa, [Código Tipo Funcionário] = @Código_Tipo_Funcionário, [Nome Tipo Funcionário] = @Nome_Tipo_Funcionário, [Numero Cracha] = @Numero_Cracha, [IBGE Municipio] = @IBGE_Municipio, [IBGE UF] = @IBGE_UF, [Numero] = @Numero, [Complemento] = @Complemento, [DDD_Celular] = @DDD_Celular, [Telefone_Celular] = @Telefone_Celular, [DDD_Comercial] = @DDD_Comercial, [Telefone_comercial] = @Telefone_Comercial, [Email_Alternativo] = @Email_Alternativo, [Codigo_Regiao] = @Codigo_Regiao, [Contato_Comercial] = @Contato_Comercial, [DDD_FAX] = @DDD_FAX, [Tipo_Pessoa] = @Tipo_Pessoa, [FidelidadeWeb] = @FidelidadeWeb, [SolicitarCPFNota] = @SolicitarCPFNota, [CpfNoCupomFiscalFidelidade] = @CpfNoCupomFiscalFidelidade, [NomeTimeFutebol] = @NomeTimeFutebol
+WHERE [Código Cliente] = @Código_Cliente AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Clientes_Update_Registro_PedidoOnline]
 @Codigo_Cliente int = NULL,
@@ -7355,35 +7808,39 @@ CREATE PROCEDURE [Clientes_Update_Registro_PedidoOnline]
 @Telefone varchar(255) = NULL,
 @e_mail varchar(255) = NULL,
 @Taxa_Entrega decimal(18,4) = NULL,
-@Numero_Municipio varchar(255) = NULL,
-@Numero_UF varchar(255) = NULL,
+@Numero_Municipio int = NULL,
+@Numero_UF int = NULL,
 @Numero int = NULL,
 @Complemento varchar(255) = NULL,
-@TipoMidia int = NULL
+@TipoMidia varchar(100) = NULL
 AS
-UPDATE [Clientes] SET [Nome Cliente] = @Nome_Cliente, [Endereço] = @Endereco, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDD] = @DDD, [Telefone] = @Telefone, [Email] = @e_mail, [Taxa Entrega] = @Taxa_Entrega, [Complemento] = @Complemento, [Tipo Midia] = @TipoMidia WHERE [Código Cliente] = @Codigo_Cliente AND [Loja] = @Loja AND [Numero] = @Numero
+-- the online order's customer, with the IBGE numbers of its city and state
+UPDATE [Clientes] SET [Nome Cliente] = @Nome_Cliente, [Endereço] = @Endereco, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [DDD] = @DDD, [Telefone] = @Telefone, [e-mail] = @e_mail, [Email] = @e_mail, [Taxa Entrega] = @Taxa_Entrega, [IBGE Municipio] = @Numero_Municipio, [IBGE_Municipio] = @Numero_Municipio, [IBGE UF] = @Numero_UF, [Numero] = @Numero, [Complemento] = @Complemento, [Tipo Midia] = @TipoMidia
+WHERE [Código Cliente] = @Codigo_Cliente AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Cofre_Movimento_Delete]
 @Numero_Controle int = NULL,
-@Código_Loja int = NULL
+@Loja int = NULL,
+@Deletado bit = NULL
 AS
-DELETE FROM [Movimentação Cofre] WHERE [Numero Controle] = @Numero_Controle AND [Código Loja] = @Código_Loja
+-- the movement is kept, flagged as deleted
+UPDATE [Movimentação Cofre] SET [Deletado] = @Deletado WHERE [Numero Controle] = @Numero_Controle AND [Nº Loja] = @Loja
 GO
 CREATE PROCEDURE [Cofre_Movimento_Insert]
 @CaixaData datetime = NULL,
-@OperaçãoData datetime = NULL,
+@OperacaoData datetime = NULL,
 @Operador varchar(255) = NULL,
-@Campo_1_14 varchar(255) = NULL,
+@Campo_1_2 decimal(18,4) = NULL,
 @Campo_1_4 decimal(18,4) = NULL,
 @Campo_1_5 decimal(18,4) = NULL,
-@Campo_1_142 decimal(18,4) = NULL,
+@Campo_1_14 decimal(18,4) = NULL,
 @Campo_1_15 decimal(18,4) = NULL,
 @Campo_1_17 decimal(18,4) = NULL,
 @Campo_1_18 decimal(18,4) = NULL,
-@Campo_1_2 varchar(255) = NULL,
+@Campo_2_4 decimal(18,4) = NULL,
 @Campo_2_6 decimal(18,4) = NULL,
-@Campo_3_3 varchar(255) = NULL,
-@Campo_3_32 decimal(18,4) = NULL,
+@Campo_3_2 decimal(18,4) = NULL,
+@Campo_3_3 decimal(18,4) = NULL,
 @Campo_3_4 decimal(18,4) = NULL,
 @Campo_3_5 decimal(18,4) = NULL,
 @Campo_3_6 decimal(18,4) = NULL,
@@ -7392,42 +7849,52 @@ CREATE PROCEDURE [Cofre_Movimento_Insert]
 @Campo_3_9 decimal(18,4) = NULL,
 @Campo_3_10 decimal(18,4) = NULL,
 @Campo_3_11 decimal(18,4) = NULL,
-@Campo_4_4 varchar(255) = NULL,
+@Campo_4_1 decimal(18,4) = NULL,
 @Campo_4_2 decimal(18,4) = NULL,
 @Campo_4_3 decimal(18,4) = NULL,
-@Campo_4_42 decimal(18,4) = NULL,
+@Campo_4_4 decimal(18,4) = NULL,
 @Campo_4_5 decimal(18,4) = NULL,
 @Campo_4_6 decimal(18,4) = NULL,
-@arzHistorico varchar(255) = NULL,
+@Historico varchar(255) = NULL,
 @Finalizado bit = NULL,
-@Código_Loja int = NULL,
-@GUID varchar(255) = NULL,
-@arzDeletado bit = NULL
+@Loja int = NULL,
+@GUID varchar(50) = NULL,
+@Deletado bit = NULL
 AS
-INSERT INTO [Movimentação Cofre] ([Campo 1.14], [Campo 1.2], [Campo 3.3], [Campo 4.4], [Finalizado], [Código Loja], [GUID]) VALUES (@Campo_1_14, @Campo_1_2, @Campo_3_3, @Campo_4_4, @Finalizado, @Código_Loja, @GUID)
+-- the safe's movement of the register day @CaixaData; its control number is the store's next
+DECLARE @NumeroControle int
+SELECT @NumeroControle = ISNULL(MAX([Numero Controle]), 0) + 1 FROM [Movimentação Cofre] WHERE [Nº Loja] = @Loja
+INSERT INTO [Movimentação Cofre] ([Numero Controle], [Data Caixa], [Data Operação], [Operador], [Campo 1.2], [Campo 1.4], [Campo 1.5], [Campo 1.14], [Campo 1.15], [Campo 1.17], [Campo 1.18], [Campo 2.4], [Campo 2.6], [Campo 3.2], [Campo 3.3], [Campo 3.4], [Campo 3.5], [Campo 3.6], [Campo 3.7], [Campo 3.8], [Campo 3.9], [Campo 3.10], [Campo 3.11], [Campo 4.1], [Campo 4.2], [Campo 4.3], [Campo 4.4], [Campo 4.5], [Campo 4.6], [Histórico], [Finalizado], [Nº Loja], [Código Loja], [GUID], [Deletado])
+VALUES (@NumeroControle, @CaixaData, @OperacaoData, @Operador, @Campo_1_2, @Campo_1_4, @Campo_1_5, @Campo_1_14, @Campo_1_15, @Campo_1_17, @Campo_1_18, @Campo_2_4, @Campo_2_6, @Campo_3_2, @Campo_3_3, @Campo_3_4, @Campo_3_5, @Campo_3_6, @Campo_3_7, @Campo_3_8, @Campo_3_9, @Campo_3_10, @Campo_3_11, @Campo_4_1, @Campo_4_2, @Campo_4_3, @Campo_4_4, @Campo_4_5, @Campo_4_6, @Historico, @Finalizado, @Loja, @Loja, @GUID, @Deletado)
 GO
 CREATE PROCEDURE [Cofre_Movimento_Select]
 @Data datetime = NULL,
-@SelecaoLojaC decimal(18,4) = NULL,
-@p3 varchar(255) = NULL
+@Loja int = NULL,
+@Comparacao varchar(2) = NULL
 AS
-SELECT * FROM [Movimentação Cofre]
+-- @Comparacao '=': the movement of the day @Data; '<': the last one before it; '>': the first one after it. @Loja NULL: every store
+IF @Comparacao = '<'
+SELECT TOP 1 * FROM [Movimentação Cofre] WHERE [Data Caixa] < @Data AND (@Loja IS NULL OR [Nº Loja] = @Loja) AND ISNULL([Deletado], 0) = 0 ORDER BY [Data Caixa] DESC
+ELSE IF @Comparacao = '>'
+SELECT TOP 1 * FROM [Movimentação Cofre] WHERE [Data Caixa] > @Data AND (@Loja IS NULL OR [Nº Loja] = @Loja) AND ISNULL([Deletado], 0) = 0 ORDER BY [Data Caixa]
+ELSE
+SELECT * FROM [Movimentação Cofre] WHERE [Data Caixa] = @Data AND (@Loja IS NULL OR [Nº Loja] = @Loja) AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Cofre_Movimento_Update]
 @CaixaData datetime = NULL,
-@OperaçãoData datetime = NULL,
+@OperacaoData datetime = NULL,
 @Operador varchar(255) = NULL,
-@Campo_1_14 varchar(255) = NULL,
+@Campo_1_2 decimal(18,4) = NULL,
 @Campo_1_4 decimal(18,4) = NULL,
 @Campo_1_5 decimal(18,4) = NULL,
-@Campo_1_142 decimal(18,4) = NULL,
+@Campo_1_14 decimal(18,4) = NULL,
 @Campo_1_15 decimal(18,4) = NULL,
 @Campo_1_17 decimal(18,4) = NULL,
 @Campo_1_18 decimal(18,4) = NULL,
-@Campo_1_2 varchar(255) = NULL,
+@Campo_2_4 decimal(18,4) = NULL,
 @Campo_2_6 decimal(18,4) = NULL,
-@Campo_3_3 varchar(255) = NULL,
-@Campo_3_32 decimal(18,4) = NULL,
+@Campo_3_2 decimal(18,4) = NULL,
+@Campo_3_3 decimal(18,4) = NULL,
 @Campo_3_4 decimal(18,4) = NULL,
 @Campo_3_5 decimal(18,4) = NULL,
 @Campo_3_6 decimal(18,4) = NULL,
@@ -7436,18 +7903,19 @@ CREATE PROCEDURE [Cofre_Movimento_Update]
 @Campo_3_9 decimal(18,4) = NULL,
 @Campo_3_10 decimal(18,4) = NULL,
 @Campo_3_11 decimal(18,4) = NULL,
-@Campo_4_4 varchar(255) = NULL,
+@Campo_4_1 decimal(18,4) = NULL,
 @Campo_4_2 decimal(18,4) = NULL,
 @Campo_4_3 decimal(18,4) = NULL,
-@Campo_4_42 decimal(18,4) = NULL,
+@Campo_4_4 decimal(18,4) = NULL,
 @Campo_4_5 decimal(18,4) = NULL,
 @Campo_4_6 decimal(18,4) = NULL,
-@arzHistorico varchar(255) = NULL,
+@Historico varchar(255) = NULL,
 @Finalizado bit = NULL,
-@Código_Loja int = NULL,
-@Numero_Controle int = NULL
+@Loja int = NULL,
+@NumeroControle int = NULL
 AS
-UPDATE [Movimentação Cofre] SET [Campo 1.14] = @Campo_1_14, [Campo 1.2] = @Campo_1_2, [Campo 3.3] = @Campo_3_3, [Campo 4.4] = @Campo_4_4, [Finalizado] = @Finalizado WHERE [Código Loja] = @Código_Loja AND [Numero Controle] = @Numero_Controle
+UPDATE [Movimentação Cofre] SET [Data Caixa] = @CaixaData, [Data Operação] = @OperacaoData, [Operador] = @Operador, [Campo 1.2] = @Campo_1_2, [Campo 1.4] = @Campo_1_4, [Campo 1.5] = @Campo_1_5, [Campo 1.14] = @Campo_1_14, [Campo 1.15] = @Campo_1_15, [Campo 1.17] = @Campo_1_17, [Campo 1.18] = @Campo_1_18, [Campo 2.4] = @Campo_2_4, [Campo 2.6] = @Campo_2_6, [Campo 3.2] = @Campo_3_2, [Campo 3.3] = @Campo_3_3, [Campo 3.4] = @Campo_3_4, [Campo 3.5] = @Campo_3_5, [Campo 3.6] = @Campo_3_6, [Campo 3.7] = @Campo_3_7, [Campo 3.8] = @Campo_3_8, [Campo 3.9] = @Campo_3_9, [Campo 3.10] = @Campo_3_10, [Campo 3.11] = @Campo_3_11, [Campo 4.1] = @Campo_4_1, [Campo 4.2] = @Campo_4_2, [Campo 4.3] = @Campo_4_3, [Campo 4.4] = @Campo_4_4, [Campo 4.5] = @Campo_4_5, [Campo 4.6] = @Campo_4_6, [Histórico] = @Historico, [Finalizado] = @Finalizado
+WHERE [Numero Controle] = @NumeroControle AND [Nº Loja] = @Loja
 GO
 CREATE PROCEDURE [Coletores_Insert]
 @Crt decimal(18,4) = NULL,
@@ -7592,50 +8060,65 @@ AS
 UPDATE [Combo] SET [Descricao] = @Descricao, [ValorDesconto] = @ValorDesconto, [Operador] = @Operador, [DataAtualizacao] = GETDATE() WHERE [codigo] = @Codigo AND [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [ComissoesLocal_Insert]
-@ConfigAgenteCodigo varchar(255) = NULL,
-@DayHour datetime = NULL,
+@CodigoVendedor int = NULL,
+@DataHora datetime = NULL,
 @Nº_Cupom int = NULL,
 @Valor decimal(18,4) = NULL,
-@ConfigAgenteNome varchar(255) = NULL,
 @Operador varchar(255) = NULL,
-@ConfigPeriodo decimal(18,4) = NULL,
+@Periodo varchar(100) = NULL,
 @Repique bit = NULL,
-@ConfigLoja decimal(18,4) = NULL,
+@Loja int = NULL,
 @IsEntrega bit = NULL,
 @IsRetirada bit = NULL,
-@CaixaNumero decimal(18,4) = NULL,
+@CaixaNumero int = NULL,
 @Data_Caixa datetime = NULL,
-@p14 bit = NULL,
-@Valor2 decimal(18,4) = NULL,
-@p16 bit = NULL,
-@TempoPrevisto decimal(18,4) = NULL,
-@TempoEntrega decimal(18,4) = NULL,
+@GravarEmMoviment bit = NULL,
+@ValorBase decimal(18,4) = NULL,
+@EntregaProgramada bit = NULL,
+@TempoPrevisto int = NULL,
+@TempoEntrega int = NULL,
 @TempoRetirada decimal(18,4) = NULL,
-@TempoSaida decimal(18,4) = NULL,
+@TempoSaida int = NULL,
 @bRetirouNoBalcao bit = NULL,
-@LojaCliente decimal(18,4) = NULL,
-@CodigoCliente decimal(18,4) = NULL,
+@LojaCliente int = NULL,
+@CodigoCliente int = NULL,
 @expLive bit = NULL,
-@guidNFE varchar(255) = NULL,
-@NULL varchar(255) = NULL,
-@guidVendaGravar varchar(255) = NULL,
-@p28 bit = NULL,
-@p29 bit = NULL,
-@p30 bit = NULL,
-@p31 bit = NULL
+@guidNFE varchar(50) = NULL,
+@guidVenda varchar(50) = NULL,
+@ComissaoServico bit = NULL,
+@ComissaoAgente bit = NULL
 AS
-INSERT INTO [Comissões Local] ([Nº Cupom], [Valor], [Repique], [Data Caixa]) VALUES (@Nº_Cupom, @Valor, @Repique, @Data_Caixa)
+-- the waiter's (or the counter agent's) commission on the sale; the delivery times in minutes:
+-- agreed (@TempoPrevisto), delivery, order to return (@TempoRetirada) and order to departure (@TempoSaida)
+INSERT INTO [Comissões Local] ([Código Vendedor], [Data/Hora], [Nº Cupom], [Valor], [Operador], [Período], [Repique], [Loja], [Entrega], [Retirada], [Nº Caixa], [Data Caixa], [Gravar em moviment], [Valor Base], [Entrega_Programada], [Tempo Combinado], [Tempo Entrega], [Tempo Total Entrega], [Tempo Preparo], [Retirada Balcão], [Loja Cliente], [Código Cliente], [Exportar Live], [GuidNfe], [GuidVenda], [Comissão Serviço], [ComissaoAgenteTuristico])
+VALUES (@CodigoVendedor, @DataHora, @Nº_Cupom, @Valor, @Operador, @Periodo, @Repique, @Loja, @IsEntrega, @IsRetirada, @CaixaNumero, @Data_Caixa, @GravarEmMoviment, @ValorBase, @EntregaProgramada, @TempoPrevisto, @TempoEntrega, @TempoRetirada, @TempoSaida, @bRetirouNoBalcao, @LojaCliente, @CodigoCliente, @expLive, @guidNFE, @guidVenda, @ComissaoServico, @ComissaoAgente)
 GO
 CREATE PROCEDURE [ComissoesSelecionaListaAtendentesPercentual]
-@p1 varchar(255) = NULL
+@Mesa int = NULL,
+@TipoAtendimento varchar(100) = NULL
 AS
-SELECT * FROM [Comissões]
+-- the waiters who launched the table's (order's) items, each with its share of the total;
+-- a sales order ('PedidoVenda') gives each waiter's own amount instead
+DECLARE @Total decimal(18,4)
+SELECT @Total = SUM(ISNULL([Quantidade], 0) * ISNULL([Preço], 0)) FROM [Movimentação] WHERE [MESA] = @Mesa AND [Garçom] IS NOT NULL
+IF @TipoAtendimento = 'PedidoVenda'
+SELECT [Garçom], SUM(ISNULL([Quantidade], 0) * ISNULL([Preço], 0)) AS [Percentual] FROM [Movimentação] WHERE [MESA] = @Mesa AND [Garçom] IS NOT NULL GROUP BY [Garçom]
+ELSE
+SELECT [Garçom], CASE WHEN ISNULL(@Total, 0) = 0 THEN 1.0 / COUNT(DISTINCT [Garçom]) ELSE SUM(ISNULL([Quantidade], 0) * ISNULL([Preço], 0)) / @Total END AS [Percentual]
+FROM [Movimentação] WHERE [MESA] = @Mesa AND [Garçom] IS NOT NULL GROUP BY [Garçom]
 GO
 CREATE PROCEDURE [Composicao_Select]
 @Código_Composto int = NULL,
 @LOJA int = NULL
 AS
-SELECT * FROM [Composições] WHERE (@Código_Composto IS NULL OR [Código Composto] = @Código_Composto) AND (@LOJA IS NULL OR [LOJA] = @LOJA)
+-- the components of a composed product as its screens list and copy them: the component's code
+-- as [Código Produto], with its menu data, its purchase price and the cost of the quantity used
+SELECT C.[Código Composto], C.[Código Composição] AS [Código Produto], E.[Nome Produto], E.[Grupo], E.[Subgrupo], E.[Unidade],
+  E.[Preço Compra] AS [Preço], C.[Quantidade] * E.[Preço Compra] / ISNULL(NULLIF(E.[Dividido por], 0), 1) AS [Custo],
+  C.[Quantidade], ISNULL(C.[Exibir Venda], 0) AS [Exibir Venda], C.[LOJA]
+FROM [Composições] C LEFT JOIN [Estoque] E ON E.[Código Produto] = C.[Código Composição] AND E.[Loja] = C.[LOJA]
+WHERE C.[Código Composto] = @Código_Composto AND C.[LOJA] = @LOJA
+ORDER BY E.[Nome Produto]
 GO
 CREATE PROCEDURE [Composicoes_Almoxarifado_Limpa]
 AS
@@ -7643,49 +8126,53 @@ DELETE FROM [Composições]
 GO
 CREATE PROCEDURE [Composicoes_Almoxarifado_Select]
 @Código_Produto float = NULL,
-@QuantidadeSaida decimal(18,4) = NULL
+@QuantidadeSaida decimal(18,4) = NULL,
+@Guid varchar(50) = NULL
 AS
-SELECT * FROM [Composições] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto)
+-- the components written for one warehouse exit (@Guid) of the composed product
+-- unused: @QuantidadeSaida (the exit's component rows already hold their quantities for it)
+SELECT [Quantidade], [Nome Produto], [Código Produto], [Preço] AS [Preço Venda], [GUID] AS [Guid], [Processado], [Composto]
+FROM [Almoxarifado Composições] WHERE [Código Composto] = @Código_Produto AND [GUID Composto] = @Guid
 GO
 CREATE PROCEDURE [Composicoes_Insert]
-@STR varchar(255) = NULL,
-@STR2 varchar(255) = NULL,
-@STR3 varchar(255) = NULL,
-@STR4 varchar(255) = NULL,
-@STR5 varchar(255) = NULL,
-@STR6 varchar(255) = NULL,
+@Codigo_Composto int = NULL,
+@Codigo_Composicao int = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Loja int = NULL,
+@Operador varchar(255) = NULL,
+@Data_Atualizacao datetime = NULL,
 @Exibir_Venda bit = NULL
 AS
-INSERT INTO [Composições] ([Exibir Venda]) VALUES (@Exibir_Venda)
+-- one component (@Codigo_Composicao) of the composed product @Codigo_Composto
+INSERT INTO [Composições] ([Código Composto], [Código Composição], [Quantidade], [LOJA], [Operador], [Data Atualização], [Exibir Venda])
+VALUES (@Codigo_Composto, @Codigo_Composicao, @Quantidade, @Loja, @Operador, @Data_Atualizacao, @Exibir_Venda)
 GO
 CREATE PROCEDURE [Conciliacao_Inserir_Recebimentos]
 @Loja int = NULL,
+@Data_Caixa datetime = NULL,
 @Nº_Caixa int = NULL,
-@Caixa decimal(18,4) = NULL,
 @Nº_Fechamento int = NULL,
 @Operador varchar(255) = NULL,
 @Tipo_Pagamento varchar(255) = NULL,
 @Lote varchar(255) = NULL,
 @Valor decimal(18,4) = NULL,
-@ContaDeposito decimal(18,4) = NULL,
-@ValidaFimSemana datetime = NULL,
+@ContaDeposito varchar(100) = NULL,
 @Vencimento datetime = NULL,
-@Valor2 decimal(18,4) = NULL,
-@p13 decimal(18,4) = NULL,
-@FormataPreco decimal(18,4) = NULL,
-@ERCENTUAL decimal(18,4) = NULL,
-@p16 bit = NULL,
-@p17 bit = NULL,
+@ValorLiquido decimal(18,4) = NULL,
+@Taxa decimal(18,4) = NULL,
+@Compensado bit = NULL,
 @Cartao bit = NULL,
 @Ticket bit = NULL,
-@Caixa2 datetime = NULL,
-@Período varchar(255) = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL,
+@DataHoraAbertura datetime = NULL,
+@Período varchar(100) = NULL,
+@Plano1 varchar(100) = NULL,
+@Plano2 varchar(100) = NULL,
 @Controle int = NULL,
 @NumeroDocumentoDebitoAutomatico decimal(18,4) = NULL
 AS
-INSERT INTO [Conciliação de Caixa] ([Loja], [Nº Caixa], [Nº Fechamento], [Tipo Pagamento], [Período]) VALUES (@Loja, @Nº_Caixa, @Nº_Fechamento, @Tipo_Pagamento, @Período)
+-- one receipt of the register's closing: its gross and net (after the card fee @Taxa, a percentage) amounts and due date
+INSERT INTO [Recebimentos] ([Loja], [Data Caixa], [Nº Caixa], [Nº Fechamento], [Data Operacao], [Operador], [Tipo Pagamento], [Lote], [Valor Total], [Conta Depósito], [Data Vencimento], [Valor Líquido], [Taxa], [Compensado], [Cartão], [Ticket], [Data/Hora Abertura], [Período], [Plano Contas 1], [Plano Contas 2], [N Controle], [NumeroDocumentoDebitoAutomatico])
+VALUES (@Loja, @Data_Caixa, @Nº_Caixa, @Nº_Fechamento, GETDATE(), @Operador, @Tipo_Pagamento, @Lote, @Valor, @ContaDeposito, @Vencimento, @ValorLiquido, @Taxa, @Compensado, @Cartao, @Ticket, @DataHoraAbertura, @Período, @Plano1, @Plano2, @Controle, @NumeroDocumentoDebitoAutomatico)
 GO
 CREATE PROCEDURE [Conciliacao_Pendentes_Carrega_Grade]
 @Loja int = NULL
@@ -7698,11 +8185,15 @@ CREATE PROCEDURE [Conciliacao_Seleciona_Data_Vcto]
 @Cartao bit = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Conciliação de Caixa] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the days to the due date and the fee of the card (@Cartao 1) or the meal ticket named @Tipo_Pagamento
+IF @Cartao = 1
+SELECT [No Dias], [Desconto], [Fechar Data Caixa] FROM [Cartões Crédito] WHERE [Nome Cartão] = @Tipo_Pagamento AND (@Loja IS NULL OR [Loja] = @Loja OR [Loja] IS NULL)
+ELSE
+SELECT [No Dias], [Desconto], CAST(0 AS bit) AS [Fechar Data Caixa] FROM [Tickets] WHERE [Nome Ticket] = @Tipo_Pagamento AND (@Loja IS NULL OR [Loja] = @Loja OR [Loja] IS NULL)
 GO
 CREATE PROCEDURE [Conciliacao_Update]
 @Valor_Apurado decimal(18,4) = NULL,
-@CodigoConta decimal(18,4) = NULL,
+@CodigoConta int = NULL,
 @DataVcto datetime = NULL,
 @Operador varchar(255) = NULL,
 @Controle int = NULL,
@@ -7710,7 +8201,9 @@ CREATE PROCEDURE [Conciliacao_Update]
 @Plano1 varchar(255) = NULL,
 @Plano2 varchar(255) = NULL
 AS
-UPDATE [Conciliação de Caixa] SET [Valor Apurado] = @Valor_Apurado WHERE [Controle] = @Controle
+-- the amount found for the closing's payment line, with the account, due date and chart of accounts it goes to
+UPDATE [Conciliação de Caixa] SET [Valor Apurado] = @Valor_Apurado, [Código Conta] = @CodigoConta, [Data Vencimento] = @DataVcto, [Operador] = @Operador, [Credor] = @Credor, [Plano Contas 1] = @Plano1, [Plano Contas 2] = @Plano2
+WHERE [Controle] = @Controle
 GO
 CREATE PROCEDURE [CONFIG_PEDIDO_VENDA_Select]
 AS
@@ -8258,10 +8751,10 @@ GO
 CREATE PROCEDURE [Configuracao_Usuarios_Inserir]
 @Codigo float = NULL,
 @Operador varchar(255) = NULL,
-@p3 datetime = NULL,
+@DataAtualizacao datetime = NULL,
 @Caixa int = NULL
 AS
-INSERT INTO [Configurações Usuarios] ([Codigo], [Operador], [Caixa]) VALUES (@Codigo, @Operador, @Caixa)
+INSERT INTO [Configurações Usuarios] ([Codigo], [Operador], [Data Atualização], [Caixa]) VALUES (@Codigo, @Operador, @DataAtualizacao, @Caixa)
 GO
 CREATE PROCEDURE [Configuracao_Vendas_Update]
 @Cobrar_Serviço bit = NULL,
@@ -8342,7 +8835,6 @@ AS
 UPDATE [Configurações Convenio09] SET [TransmitirDadosReducaoZSefaz] = @TransmitirDadosReducaoZSefaz, [ProgramarHorarioVeraoImpressoraFiscal] = @ProgramarHorarioVeraoImpressoraFiscal, [Ativar Guilhotinha Fechamento Cupom] = @Ativar_Guilhotinha_Fechamento_Cupom, [ImprimeCupomAdicionalFechamento] = @ImprimeCupomAdicionalFechamento
 GO
 CREATE PROCEDURE [Configuracoes_Entrega]
-@p1 varchar(255) = NULL
 AS
 SELECT * FROM [Configurações Entrega]
 GO
@@ -8495,78 +8987,94 @@ CREATE PROCEDURE [Conta_Corrente_Assinada_Delete]
 @Operador varchar(255) = NULL,
 @DataDelete datetime = NULL,
 @MotivoDelete varchar(255) = NULL,
-@Nothing varchar(255) = NULL,
-@GuidVenda varchar(255) = NULL,
-@SelecionaSaldoContaCorrente decimal(18,4) = NULL
+@GuidNfe varchar(50) = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-DELETE FROM [Conta Corrente Assinada] WHERE [Data Caixa] = @Data_Caixa AND [Nº Cupom] = @Nº_Cupom AND [Loja] = @Loja AND [Deletado] = @Deletado AND [Operador] = @Operador AND [GuidVenda] = @GuidVenda
+-- the signed-account entries of a cancelled sale are kept, flagged as deleted with who, when and why;
+-- an invoice's entries are found by @GuidNfe, a receipt's by its day, number and sale
+IF @GuidNfe IS NOT NULL
+UPDATE [Conta Corrente Assinada] SET [Deletado] = @Deletado, [Operador Delete] = @Operador, [Data Delete] = @DataDelete, [Motivo Delete] = @MotivoDelete
+WHERE [GuidNfe] = @GuidNfe AND [Loja] = @Loja
+ELSE
+UPDATE [Conta Corrente Assinada] SET [Deletado] = @Deletado, [Operador Delete] = @Operador, [Data Delete] = @DataDelete, [Motivo Delete] = @MotivoDelete
+WHERE [Data Caixa] = @Data_Caixa AND [Nº Cupom] = @Nº_Cupom AND [Loja] = @Loja AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
 GO
 CREATE PROCEDURE [Conta_Corrente_Assinada_Inserir]
 @DayOp datetime = NULL,
 @DayCaixa datetime = NULL,
 @Código_Cliente int = NULL,
-@Entrada bit = NULL,
-@Saida bit = NULL,
-@saldoCliente decimal(18,4) = NULL,
+@Entrada decimal(18,4) = NULL,
+@Saida decimal(18,4) = NULL,
+@Saldo decimal(18,4) = NULL,
 @Nº_Cupom int = NULL,
 @Nº_Caixa int = NULL,
 @Loja int = NULL,
-@p10 bit = NULL,
-@p11 bit = NULL,
-@ljCliente decimal(18,4) = NULL,
-@Formata_Variant_Dados varchar(255) = NULL,
+@GravarEmMoviment bit = NULL,
+@Deletado bit = NULL,
+@LojaCliente int = NULL,
+@Periodo varchar(100) = NULL,
 @Pre_Pago bit = NULL,
-@cxUnificado decimal(18,4) = NULL,
-@Formata_Variant_Dados2 varchar(255) = NULL,
+@CaixaUnificado int = NULL,
+@COO int = NULL,
 @DayMov datetime = NULL,
 @expLive bit = NULL,
 @Ordem_Nota_Fiscal int = NULL,
-@GuidNfe varchar(255) = NULL,
-@NULL varchar(255) = NULL,
-@GuidVenda varchar(255) = NULL,
-@NULL2 varchar(255) = NULL,
+@GuidNfe varchar(50) = NULL,
+@GuidVenda varchar(50) = NULL,
 @Entrega_Programada bit = NULL
 AS
-INSERT INTO [Conta Corrente Assinada] ([Código Cliente], [Entrada], [Saida], [Nº Cupom], [Nº Caixa], [Loja], [Pre Pago], [Ordem Nota Fiscal], [GuidNfe], [GuidVenda], [Entrega_Programada]) VALUES (@Código_Cliente, @Entrada, @Saida, @Nº_Cupom, @Nº_Caixa, @Loja, @Pre_Pago, @Ordem_Nota_Fiscal, @GuidNfe, @GuidVenda, @Entrega_Programada)
+-- one entry of the customer's signed account; @Saldo is the balance before it
+INSERT INTO [Conta Corrente Assinada] ([Data Operação], [Data Caixa], [Código Cliente], [Entrada], [Saida], [Saldo], [Nº Cupom], [Nº Caixa], [Loja], [Gravar em Moviment], [Deletado], [Loja Cliente], [Período], [Pre Pago], [Nº Caixa Unificado], [COO], [Data Movimento], [Exportar Live], [Ordem Nota Fiscal], [GuidNfe], [GuidVenda], [Entrega_Programada])
+VALUES (@DayOp, @DayCaixa, @Código_Cliente, @Entrada, @Saida, @Saldo, @Nº_Cupom, @Nº_Caixa, @Loja, @GravarEmMoviment, @Deletado, @LojaCliente, @Periodo, @Pre_Pago, @CaixaUnificado, @COO, @DayMov, @expLive, @Ordem_Nota_Fiscal, @GuidNfe, @GuidVenda, @Entrega_Programada)
+UPDATE [Conta Corrente Assinada] SET [N Controle] = [CONTROLE] WHERE [CONTROLE] = SCOPE_IDENTITY()
 GO
 CREATE PROCEDURE [Conta_Corrente_Assinada_Insert_Baixa]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL,
 @Deletado bit = NULL,
-@LjCliente decimal(18,4) = NULL,
+@LjCliente int = NULL,
 @Pre_Pago bit = NULL,
 @DataHoraBaixa datetime = NULL,
-@Formata_DataRelatorios_Dados_ST varchar(255) = NULL,
-@Formata_DataRelatorios_Dados_ST2 varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL
 AS
-INSERT INTO [Conta Corrente Assinada] ([Loja], [Deletado], [Pre Pago]) VALUES (@Loja, @Deletado, @Pre_Pago)
+-- settles the customer's signed account for the period: one entry paying what its entries from @DataInicio to @DataFim left open
+DECLARE @Aberto decimal(18,4)
+SELECT @Aberto = SUM(ISNULL([Saida], 0) - ISNULL([Entrada], 0)) FROM [Conta Corrente Assinada]
+WHERE [Código Cliente] = @Codigo AND [Loja Cliente] = @LjCliente AND [Data Operação] >= @DataInicio AND [Data Operação] <= @DataFim AND ISNULL([Deletado], 0) = 0
+INSERT INTO [Conta Corrente Assinada] ([Data Operação], [Data Caixa], [Código Cliente], [Loja Cliente], [Loja], [Entrada], [Saida], [Deletado], [Pre Pago])
+VALUES (@DataHoraBaixa, @DataHoraBaixa, @Codigo, @LjCliente, @Loja, ISNULL(@Aberto, 0), 0, @Deletado, @Pre_Pago)
+UPDATE [Conta Corrente Assinada] SET [N Controle] = [CONTROLE] WHERE [CONTROLE] = SCOPE_IDENTITY()
 GO
 CREATE PROCEDURE [Conta_Corrente_Assinada_Vincula_Cancelamento]
 AS
 SELECT * FROM [Conta Corrente Assinada]
 GO
 CREATE PROCEDURE [Conta_Corrente_Filtra_Grade]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL,
-@Loja2 decimal(18,4) = NULL,
 @DataBusca1 datetime = NULL,
 @DataBusca2 datetime = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Caixa] BETWEEN @DataBusca1 AND @DataBusca2
+-- the customer's signed-account entries of the register days from @DataBusca1 to @DataBusca2
+SELECT * FROM [Conta Corrente Assinada] WHERE [Código Cliente] = @Codigo AND [Loja] = @Loja AND [Data Caixa] BETWEEN @DataBusca1 AND @DataBusca2 AND ISNULL([Deletado], 0) = 0
+ORDER BY [Data Caixa], [CONTROLE]
 GO
 CREATE PROCEDURE [Conta_Corrente_Listagem_Cliente]
-@Codigo decimal(18,4) = NULL,
+@Codigo int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Conta Corrente Assinada] WHERE [Código Cliente] = @Codigo AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0 ORDER BY [Data Caixa], [CONTROLE]
 GO
 CREATE PROCEDURE [Conta_Corrente_Recalcula_Saldo]
-@CONTROLE varchar(255) = NULL,
+@CONTROLE int = NULL,
 @Código_Cliente int = NULL,
 @Loja int = NULL,
 @ValorDiferenca decimal(18,4) = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@CONTROLE IS NULL OR [CONTROLE] = @CONTROLE) AND (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- a removed entry changes by @ValorDiferenca the balance kept on it and on the customer's later entries
+UPDATE [Conta Corrente Assinada] SET [Saldo] = ISNULL([Saldo], 0) + @ValorDiferenca
+WHERE [Código Cliente] = @Código_Cliente AND [Loja] = @Loja AND [CONTROLE] >= @CONTROLE
 GO
 CREATE PROCEDURE [Conta_Corrente_Seleciona_Registro]
 @Nº_Cupom int = NULL,
@@ -8575,7 +9083,7 @@ CREATE PROCEDURE [Conta_Corrente_Seleciona_Registro]
 @Nº_Caixa int = NULL,
 @GuidVenda varchar(255) = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@Nº_Cupom IS NULL OR [Nº Cupom] = @Nº_Cupom) AND (@Loja IS NULL OR [Loja] = @Loja) AND (@Nº_Caixa IS NULL OR [Nº Caixa] = @Nº_Caixa) AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
+SELECT * FROM [Conta Corrente Assinada] WHERE [Nº Cupom] = @Nº_Cupom AND [Data Caixa] = @Data_Caixa AND [Loja] = @Loja AND [Nº Caixa] = @Nº_Caixa AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
 GO
 CREATE PROCEDURE [Conta_Corrente_Seleciona_Saldo]
 @Código_Cliente int = NULL,
@@ -8675,29 +9183,28 @@ GO
 CREATE PROCEDURE [Contas_Fechadas_Update]
 @Nº_Cupom int = NULL,
 @Mesa int = NULL,
-@p3 datetime = NULL,
+@DataHoraFechamento datetime = NULL,
 @Operador varchar(255) = NULL,
 @Periodo varchar(255) = NULL,
 @Valor_Desconto decimal(18,4) = NULL,
 @OperadorDesconto varchar(255) = NULL,
 @ExpliqueDesconto varchar(255) = NULL,
-@arzCliente decimal(18,4) = NULL,
+@Cliente int = NULL,
 @ValidadorDesconto varchar(255) = NULL,
-@Nullo varchar(255) = NULL,
-@Nullo2 varchar(255) = NULL,
-@arzCliente2 decimal(18,4) = NULL,
-@Nullo3 varchar(255) = NULL,
 @ValorDescontoCombo decimal(18,4) = NULL,
 @taxaEntrega decimal(18,4) = NULL,
 @valorDescontoFidelidade decimal(18,4) = NULL
 AS
-UPDATE [Contas Fechadas] SET [Valor Desconto] = @Valor_Desconto, [ValorDescontoCombo] = @ValorDescontoCombo WHERE [Nº Cupom] = @Nº_Cupom AND [Mesa] = @Mesa
+-- the closed bill's closing: its time, operator, period, the discount left after the combo and loyalty ones (with who gave it and why), customer and delivery fee
+UPDATE [Contas Fechadas] SET [Data/Hora Fechamento] = @DataHoraFechamento, [Operador] = @Operador, [Período] = @Periodo, [Valor Desconto] = @Valor_Desconto, [Operador Desconto] = @OperadorDesconto, [Motivo Desconto] = @ExpliqueDesconto, [Código Cliente] = @Cliente, [Validador Desconto] = @ValidadorDesconto, [ValorDescontoCombo] = @ValorDescontoCombo, [Taxa Entrega] = @taxaEntrega, [ValorDescontoFidelidade] = @valorDescontoFidelidade
+WHERE [Nº Cupom] = @Nº_Cupom AND [Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega]
 @Loja int = NULL,
 @Filtro varchar(255) = ''
 AS
-SELECT [Código Conta] AS [CodigoConta], [Nome Conta] AS [NomeConta], [Conta Corrente] AS [ContaCorrente], [DigitoVerificadorContaCorrente] AS [DigitoContaCorrente], [CodigoConvenio] AS [Convenio], [DigitoConvenio], [Codigobanco] AS [CodigoBacen]
+SELECT [Código Conta] AS [CodigoConta], [Nome Conta] AS [NomeConta], [Conta Corrente] AS [ContaCorrente], [DigitoVerificadorContaCorrente] AS [DigitoContaCorrente], [CodigoConvenio] AS [Convenio], [DigitoConvenio], [Codigobanco] AS [CodigoBacen],
+ISNULL([Conta Corrente], '') + '-' + ISNULL([DigitoVerificadorContaCorrente], '') AS [ContaCorrenteDigito], ISNULL([CodigoConvenio], '') + '-' + ISNULL([DigitoConvenio], '') AS [ConvenioDigito]
 FROM [Contas Financeiras] WHERE [Loja] = @Loja AND (ISNULL(@Filtro, '') = '' OR [Nome Conta] LIKE '%' + @Filtro + '%') ORDER BY [Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega_Grade]
@@ -8938,7 +9445,12 @@ GO
 CREATE PROCEDURE [Contas_Pagar_Pagamento_Seleciona_Contas_Bancarias]
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the store's financial accounts a bill is paid from, with their cash-book balance (0: every store's, as the reports pass)
+SELECT CF.[Código Conta] AS [Código], CF.[Nome Conta] AS [Conta],
+(SELECT ISNULL(SUM(ISNULL(L.[Entrada], 0) - ISNULL(L.[Saida], 0)), 0) FROM [Livro Caixa] L WHERE L.[Código Conta] = CF.[Código Conta] AND L.[Loja] = CF.[Loja] AND ISNULL(L.[Deletado], 0) = 0) AS [Saldo]
+FROM [Contas Financeiras] CF
+WHERE ISNULL(@Loja, 0) = 0 OR CF.[Loja] = @Loja
+ORDER BY CF.[Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Pagar_Seleciona_Registro]
 @NumeroControle int = NULL,
@@ -8986,20 +9498,22 @@ UPDATE [Contas a Pagar] SET [Data Atualização] = @DataAtualizacao, [Operador] 
 WHERE [N Controle] = @NumeroControle AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Contas_Reimpressas_Inserir]
-@Cupom decimal(18,4) = NULL,
-@Mesa decimal(18,4) = NULL,
+@Cupom int = NULL,
+@Mesa int = NULL,
 @Data_Hora_Reimpressão datetime = NULL,
 @Operador varchar(255) = NULL,
-@Periodo decimal(18,4) = NULL,
+@Periodo varchar(100) = NULL,
 @Motivo varchar(255) = NULL,
 @Valor decimal(18,4) = NULL,
-@Cliente decimal(18,4) = NULL,
+@Cliente int = NULL,
 @Código_Loja int = NULL,
 @GravarEmMoviment bit = NULL,
 @Data_Caixa datetime = NULL,
-@LjCliente decimal(18,4) = NULL
+@LjCliente int = NULL
 AS
-INSERT INTO [Contas Reimpressas] ([Data/Hora Reimpressão], [Código Loja], [Data Caixa]) VALUES (@Data_Hora_Reimpressão, @Código_Loja, @Data_Caixa)
+-- the till's reprinted bill, listed at the register's closing and then moved to [Contas Reimpressas]
+INSERT INTO [Contas Reimpressas Local] ([Nº Cupom], [Mesa], [Data/Hora Reimpressão], [Operador], [Período], [Motivo], [Valor], [Código Cliente], [Código Loja], [Gravar em moviment], [Data Caixa], [Loja Cliente])
+VALUES (@Cupom, @Mesa, @Data_Hora_Reimpressão, @Operador, @Periodo, @Motivo, @Valor, @Cliente, @Código_Loja, @GravarEmMoviment, @Data_Caixa, @LjCliente)
 GO
 CREATE PROCEDURE [ContasFechadasStatus]
 @Mesa int = NULL
@@ -9023,9 +9537,14 @@ AS
 SELECT * FROM [Controle Tablita] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
 GO
 CREATE PROCEDURE [Controle_Tablita_Seleciona_Funcionario]
-@Atendente decimal(18,4) = NULL
+@Atendente int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Controle Tablita]
+-- the waiter and the range of the last tablet block (tablita) handed to it
+SELECT TOP 1 F.[Código Funcionário], F.[Nome Funcionário], F.[Tablita], T.[Tablita Início], T.[Tablita Fim], T.[Tablita Atual]
+FROM [Funcionários] F LEFT JOIN [Tablitas] T ON T.[Código Funcionário] = F.[Código Funcionário] AND T.[Loja] = F.[Loja]
+WHERE F.[Código Funcionário] = @Atendente AND F.[Loja] = @Loja
+ORDER BY T.[Data Operação] DESC
 GO
 CREATE PROCEDURE [ControleAcessoDelete]
 @Operador int = 0,
@@ -9068,42 +9587,43 @@ AND ISNULL([PED], 0) = ISNULL(@PED, 0)
 GO
 CREATE PROCEDURE [CotacaodePrecos_Insert]
 @Código_Cotação int = NULL,
-@p2 datetime = NULL,
-@GetRowCellDisplayText varchar(255) = NULL,
-@GetRowCellDisplayText2 varchar(255) = NULL,
+@Data_Cotacao datetime = NULL,
+@Código_Produto float = NULL,
+@Nome_Produto varchar(255) = NULL,
 @Código_Fornecedor1 int = NULL,
-@null varchar(255) = NULL,
 @Código_Fornecedor2 int = NULL,
-@null2 varchar(255) = NULL,
 @Código_Fornecedor3 int = NULL,
-@null3 varchar(255) = NULL,
 @Código_Fornecedor4 int = NULL,
-@null4 varchar(255) = NULL,
-@GetRowCellDisplayText3 varchar(255) = NULL,
-@GetRowCellDisplayText4 varchar(255) = NULL,
-@GetRowCellDisplayText5 varchar(255) = NULL,
-@GetRowCellDisplayText6 varchar(255) = NULL,
-@GetRowCellDisplayText7 varchar(255) = NULL,
-@GetRowCellDisplayText8 varchar(255) = NULL,
-@GridView2 varchar(255) = NULL,
-@p20 decimal(18,4) = NULL,
-@GetRowCellDisplayText9 varchar(255) = NULL,
-@GetRowCellDisplayText10 varchar(255) = NULL,
-@GridView22 varchar(255) = NULL,
-@p24 bit = NULL,
-@ConfigUsuarioNome varchar(255) = NULL,
-@GridView23 varchar(255) = NULL,
-@GetRowCellDisplayText11 varchar(255) = NULL
+@Preço_Fornecedor1 decimal(18,4) = NULL,
+@Preço_Fornecedor2 decimal(18,4) = NULL,
+@Preço_Fornecedor3 decimal(18,4) = NULL,
+@Preço_Fornecedor4 decimal(18,4) = NULL,
+@Grupo varchar(255) = NULL,
+@Subgrupo varchar(255) = NULL,
+@Vencedor int = NULL,
+@Condicao_Pagamento varchar(255) = NULL,
+@Prazo_Entrega datetime = NULL,
+@Sugestao decimal(18,4) = NULL,
+@Encerrado bit = NULL,
+@Responsavel varchar(255) = NULL,
+@Preço_Compra decimal(18,4) = NULL,
+@Unidade_Compra varchar(50) = NULL,
+@Cotacao_Loja bit = NULL,
+@Qtde_Produto decimal(18,4) = NULL
 AS
-INSERT INTO [Cotação de Preços] ([Código Cotação], [Código Fornecedor1], [Código Fornecedor2], [Código Fornecedor3], [Código Fornecedor4]) VALUES (@Código_Cotação, @Código_Fornecedor1, @Código_Fornecedor2, @Código_Fornecedor3, @Código_Fornecedor4)
+-- one product line of a price quotation, with up to four suppliers and their prices;
+-- a stores' quotation (@Cotacao_Loja 1) puts the store and its quantities in the supplier slots
+INSERT INTO [Cotação de Preços] ([Código Cotação], [Data Cotação], [Código Produto], [Nome Produto], [Código Fornecedor1], [Código Fornecedor2], [Código Fornecedor3], [Código Fornecedor4], [Preço Fornecedor1], [Preço Fornecedor2], [Preço Fornecedor3], [Preço Fornecedor4], [Grupo], [Subgrupo], [Vencedor], [Condição Pagamento], [Prazo Entrega], [Sugestão], [Encerrado], [Responsável], [Preço Compra], [Unidade Compra], [Cotação Loja], [qtde_produto])
+VALUES (@Código_Cotação, @Data_Cotacao, @Código_Produto, @Nome_Produto, @Código_Fornecedor1, @Código_Fornecedor2, @Código_Fornecedor3, @Código_Fornecedor4, @Preço_Fornecedor1, @Preço_Fornecedor2, @Preço_Fornecedor3, @Preço_Fornecedor4, @Grupo, @Subgrupo, @Vencedor, @Condicao_Pagamento, @Prazo_Entrega, @Sugestao, @Encerrado, @Responsavel, @Preço_Compra, @Unidade_Compra, @Cotacao_Loja, @Qtde_Produto)
 GO
 CREATE PROCEDURE [CotacaoLojas_Insert]
 @Código_Cotação int = NULL,
-@GetRowCellDisplayText varchar(255) = NULL,
-@GetRowCellDisplayText2 varchar(255) = NULL,
-@GetRowCellDisplayText3 decimal(18,4) = NULL
+@Código_Produto float = NULL,
+@Código_Loja int = NULL,
+@Sugestao_Loja decimal(18,4) = NULL
 AS
-INSERT INTO [Cotação Lojas] ([Código Cotação]) VALUES (@Código_Cotação)
+-- the quantity a store is suggested to order of the quoted product
+INSERT INTO [Cotação Lojas] ([Código Cotação], [Código Produto], [Código Loja], [Sugestão Loja]) VALUES (@Código_Cotação, @Código_Produto, @Código_Loja, @Sugestao_Loja)
 GO
 CREATE PROCEDURE [CST_Carrega_Grade]
 AS
@@ -9150,18 +9670,20 @@ CREATE PROCEDURE [Desconto_Atualiza_Infos]
 @Mesa int = NULL,
 @Operador varchar(255) = NULL,
 @Explique varchar(255) = NULL,
-@Cliente decimal(18,4) = NULL,
-@lojaCliente decimal(18,4) = NULL,
+@Cliente int = NULL,
+@lojaCliente int = NULL,
 @Valor decimal(18,4) = NULL,
-@crtTextoTP varchar(255) = NULL,
+@Validador varchar(255) = NULL,
 @descontoCombo decimal(18,4) = NULL,
 @descontoFidelidade decimal(18,4) = NULL
 AS
-UPDATE [Descontos] SET [Operador] = @Operador WHERE [Mesa] = @Mesa
+-- the discount of the table's closed bill: who gave it and why, the customer, the amount left after the combo and loyalty discounts
+UPDATE [Descontos Local] SET [Operador] = @Operador, [Motivo] = @Explique, [Código Cliente] = @Cliente, [Loja Cliente] = @lojaCliente, [Valor Desconto] = @Valor, [Validador] = @Validador, [Valor Desconto Combo] = @descontoCombo, [Valor Desconto Fidelidade] = @descontoFidelidade
+WHERE [Mesa] = @Mesa AND [Nº Fechamento] IS NULL
 GO
 CREATE PROCEDURE [Desconto_Inserir]
 @Desconto decimal(18,4) = NULL,
-@NumeroCupom decimal(18,4) = NULL,
+@NumeroCupom int = NULL,
 @Operador varchar(255) = NULL,
 @Valor_Total decimal(18,4) = NULL,
 @Número_Pessoas int = NULL,
@@ -9170,22 +9692,22 @@ CREATE PROCEDURE [Desconto_Inserir]
 @Mesa int = NULL,
 @hrOperacao datetime = NULL,
 @Loja int = NULL,
-@Nº_Caixa int = NULL,
-@Caixa decimal(18,4) = NULL,
-@CodigoClienteFidelidade decimal(18,4) = NULL,
+@Data_Caixa datetime = NULL,
+@Caixa int = NULL,
+@CodigoClienteFidelidade int = NULL,
 @vrCartao bit = NULL,
 @TipoDescontoFidelidade varchar(255) = NULL,
 @Setor varchar(255) = NULL,
-@LojaClienteFidelidade decimal(18,4) = NULL,
+@LojaClienteFidelidade int = NULL,
 @CupomFidelidade varchar(255) = NULL,
 @expLive bit = NULL,
-@guidNFE varchar(255) = NULL,
-@NULL varchar(255) = NULL,
-@guidVenda varchar(255) = NULL,
-@NULL2 varchar(255) = NULL,
-@p24 bit = NULL
+@guidNFE varchar(50) = NULL,
+@guidVenda varchar(50) = NULL,
+@Fidelidade bit = NULL
 AS
-INSERT INTO [Descontos] ([Operador], [Valor Total], [Número Pessoas], [Período], [Mesa], [Loja], [Nº Caixa], [Setor]) VALUES (@Operador, @Valor_Total, @Número_Pessoas, @Período, @Mesa, @Loja, @Nº_Caixa, @Setor)
+-- the till's discount on a sale (@Fidelidade 1: its web loyalty part), moved to [Descontos] at the register's closing
+INSERT INTO [Descontos Local] ([Valor Desconto], [Nº Cupom], [Operador], [Valor Total], [Número Pessoas], [Telefone], [Período], [Mesa], [Data Operação], [Loja], [Data Caixa], [Nº Caixa], [Código Cliente], [Cartão], [Motivo], [Setor], [Loja Cliente], [Cupom Fidelidade], [Exportar Live], [GuidNfe], [GuidVenda], [Fidelidade], [Gravar em moviment])
+VALUES (@Desconto, @NumeroCupom, @Operador, @Valor_Total, @Número_Pessoas, @Telefone, @Período, @Mesa, @hrOperacao, @Loja, @Data_Caixa, @Caixa, @CodigoClienteFidelidade, @vrCartao, @TipoDescontoFidelidade, @Setor, @LojaClienteFidelidade, @CupomFidelidade, @expLive, @guidNFE, @guidVenda, @Fidelidade, 1)
 GO
 CREATE PROCEDURE [Desconto_Seleciona_Infos_Conta]
 AS
@@ -9201,17 +9723,24 @@ AS
 DELETE FROM [Descontos Tipos] WHERE [Código Desconto] = @CodigoDesconto
 GO
 CREATE PROCEDURE [Descontos_Tipos_Filtra_Grade_Booleano]
-@p1 bit = NULL,
-@Nullo varchar(255) = NULL
+@Inativo bit = NULL,
+@Todos varchar(255) = NULL
 AS
-SELECT * FROM [Descontos Tipos]
+-- the active/inactive/all criteria of the discount types' search: the types keep no active flag, so each lists them all
+-- unused: @Inativo @Todos (no active flag to filter by)
+SELECT * FROM [Descontos Tipos] ORDER BY [Nome Desconto]
 GO
 CREATE PROCEDURE [Descontos_Tipos_Filtra_Grade_Texto_Numero]
 @Pesquisa varchar(255) = NULL,
-@Nullo varchar(255) = NULL,
-@BuscaRapida decimal(18,4) = NULL
+@Texto varchar(255) = NULL,
+@Numero decimal(18,4) = NULL
 AS
+-- @Pesquisa is the search combo's caption: "Código" and "Valor Desconto" match @Numero, "Nome Desconto" the LIKE pattern @Texto
 SELECT * FROM [Descontos Tipos]
+WHERE (@Pesquisa LIKE 'C%digo' AND [Código Desconto] = @Numero)
+OR (@Pesquisa = 'Nome Desconto' AND [Nome Desconto] LIKE @Texto)
+OR (@Pesquisa = 'Valor Desconto' AND [Valor Desconto] = @Numero)
+ORDER BY [Nome Desconto]
 GO
 CREATE PROCEDURE [Descontos_Tipos_Inserir]
 @Nome_Desconto varchar(255) = NULL,
@@ -9221,7 +9750,10 @@ CREATE PROCEDURE [Descontos_Tipos_Inserir]
 @Todos_Subgrupos bit = NULL,
 @Código_Validador int = NULL
 AS
-INSERT INTO [Descontos Tipos] ([Nome Desconto], [Valor Desconto], [Operador], [Reais], [Todos Subgrupos], [Código Validador]) VALUES (@Nome_Desconto, @Valor_Desconto, @Operador, @Reais, @Todos_Subgrupos, @Código_Validador)
+-- the new discount type takes the next code, the key its update and deletion use
+DECLARE @Codigo decimal(18,4)
+SELECT @Codigo = ISNULL(MAX([Código Desconto]), 0) + 1 FROM [Descontos Tipos]
+INSERT INTO [Descontos Tipos] ([Código Desconto], [Nome Desconto], [Valor Desconto], [Operador], [Reais], [Todos Subgrupos], [Código Validador], [Data Atualização]) VALUES (@Codigo, @Nome_Desconto, @Valor_Desconto, @Operador, @Reais, @Todos_Subgrupos, @Código_Validador, GETDATE())
 GO
 CREATE PROCEDURE [Descontos_Tipos_Seleciona_Registro]
 AS
@@ -9235,19 +9767,29 @@ CREATE PROCEDURE [Descontos_Tipos_Update]
 @Codigo decimal(18,4) = NULL,
 @Nome_Desconto varchar(255) = NULL,
 @Valor_Desconto decimal(18,4) = NULL,
-@p4 datetime = NULL,
+@DataAtualizacao datetime = NULL,
 @Operador varchar(255) = NULL,
-@Reais varchar(255) = NULL,
+@Reais bit = NULL,
 @Todos_Subgrupos bit = NULL,
-@Código_Validador int = NULL
+@Código_Validador bit = NULL
 AS
-UPDATE [Descontos Tipos] SET [Nome Desconto] = @Nome_Desconto, [Valor Desconto] = @Valor_Desconto, [Operador] = @Operador, [Reais] = @Reais, [Todos Subgrupos] = @Todos_Subgrupos WHERE [Código Validador] = @Código_Validador
+UPDATE [Descontos Tipos] SET [Nome Desconto] = @Nome_Desconto, [Valor Desconto] = @Valor_Desconto, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Reais] = @Reais, [Todos Subgrupos] = @Todos_Subgrupos, [Código Validador] = @Código_Validador
+WHERE [Código Desconto] = @Codigo
 GO
 CREATE PROCEDURE [Desperdicio_Inserir_Registro]
 @CodigoProduto int = NULL,
-@quantidadeBaixar varchar(255) = NULL
+@Quantidade decimal(18,4) = NULL,
+@CodigoLoja int = NULL,
+@Motivo varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@Tela varchar(100) = NULL,
+@NumeroTerminal int = NULL,
+@Status int = NULL,
+@ObjectId int = NULL
 AS
-INSERT INTO [Desperdicio] ([CodigoProduto]) VALUES (@CodigoProduto)
+-- the wasted quantity of the product, kept for the stock processing to lower
+INSERT INTO [Desperdicio] ([CodigoProduto], [Quantidade], [CodigoLoja], [Motivo], [Operador], [Tela], [NumeroTerminal], [STATUS], [OBJECTID], [DataAtualizacao])
+VALUES (@CodigoProduto, @Quantidade, @CodigoLoja, @Motivo, @Operador, @Tela, @NumeroTerminal, @Status, @ObjectId, GETDATE())
 GO
 CREATE PROCEDURE [Diferencas_Caixa_Inserir]
 @Data_Caixa datetime = NULL,
@@ -9267,43 +9809,47 @@ SELECT * FROM [Divide Cupom]
 GO
 CREATE PROCEDURE [Divide_Cupom_CPF_CNPJ_Deleta]
 @Mesa int = NULL,
-@CPFCNPJ varchar(255) = NULL
+@CPFCNPJ varchar(20) = NULL
 AS
-DELETE FROM [Divide Cupom CPF CNPJ] WHERE [Mesa] = @Mesa
+DELETE FROM [Divide Cupom CPF CNPJ] WHERE [Mesa] = @Mesa AND [CPFCNPJ] = @CPFCNPJ
 GO
 CREATE PROCEDURE [Divide_Cupom_CPF_CNPJ_Insert]
 @Mesa int = NULL,
-@CPFCNPJ varchar(255) = NULL
+@CPFCNPJ varchar(20) = NULL
 AS
-INSERT INTO [Divide Cupom CPF CNPJ] ([Mesa]) VALUES (@Mesa)
+-- the CPF/CNPJ one of the table's split receipts is issued to
+INSERT INTO [Divide Cupom CPF CNPJ] ([Mesa], [CPFCNPJ]) VALUES (@Mesa, @CPFCNPJ)
 GO
 CREATE PROCEDURE [Divide_Cupom_Insert]
 @Mesa int = NULL,
-@Código_Pagamento int = NULL,
+@Nome_Pagamento varchar(100) = NULL,
 @Valor decimal(18,4) = NULL,
-@Cartão decimal(18,4) = NULL,
+@Cartão bit = NULL,
 @Encerrado bit = NULL,
 @Tipo_Cartão int = NULL,
-@Codigo decimal(18,4) = NULL,
+@Código_Pagamento int = NULL,
 @Desconto decimal(18,4) = NULL,
 @GuidVenda varchar(255) = NULL,
 @valorAcrescimo decimal(18,4) = NULL,
 @NsuTef varchar(255) = NULL,
 @totalConta decimal(18,4) = NULL
 AS
-INSERT INTO [Divide Cupom] ([Mesa], [Código Pagamento], [Valor], [Cartão], [Encerrado], [Tipo Cartão], [Desconto], [GuidVenda], [NsuTef]) VALUES (@Mesa, @Código_Pagamento, @Valor, @Cartão, @Encerrado, @Tipo_Cartão, @Desconto, @GuidVenda, @NsuTef)
+-- one payment of the table's bill split into several receipts
+INSERT INTO [Divide Cupom] ([Mesa], [Nome Pagamento], [Valor], [Cartão], [Encerrado], [Tipo Cartão], [Código Pagamento], [Desconto], [GuidVenda], [Valor Acréscimo], [NsuTef], [Total Conta])
+VALUES (@Mesa, @Nome_Pagamento, @Valor, @Cartão, @Encerrado, @Tipo_Cartão, @Código_Pagamento, @Desconto, @GuidVenda, @valorAcrescimo, @NsuTef, @totalConta)
 GO
 CREATE PROCEDURE [Divide_Cupom_NFD_Deleta]
 @Mesa int = NULL,
-@NFD varchar(255) = NULL
+@NFD varchar(100) = NULL
 AS
-DELETE FROM [Divide Cupom] WHERE [Mesa] = @Mesa
+DELETE FROM [Divide Cupom] WHERE [Mesa] = @Mesa AND [NFD] = @NFD
 GO
 CREATE PROCEDURE [Divide_Cupom_NFD_Insert]
 @Mesa int = NULL,
-@NFD varchar(255) = NULL
+@NFD varchar(100) = NULL
 AS
-INSERT INTO [Divide Cupom] ([Mesa]) VALUES (@Mesa)
+-- the invoice (NFD) one of the table's split receipts is issued as
+INSERT INTO [Divide Cupom] ([Mesa], [NFD]) VALUES (@Mesa, @NFD)
 GO
 CREATE PROCEDURE [Divide_Cupom_Update_Encerrado]
 @Mesa int = NULL,
@@ -9320,26 +9866,25 @@ CREATE PROCEDURE [ECF_Log_Insert]
 @hrEmissao datetime = NULL,
 @SUBTOTAL_DOCUMENTO decimal(18,4) = NULL,
 @DESCONTO_SUBTOTAL decimal(18,4) = NULL,
-@TipoDesconto varchar(255) = NULL,
+@TipoDesconto varchar(10) = NULL,
 @Acrescimo_Subtotal decimal(18,4) = NULL,
-@TipoAcrescimo varchar(255) = NULL,
+@TipoAcrescimo varchar(10) = NULL,
 @Total_Documento decimal(18,4) = NULL,
 @Cancelado varchar(255) = NULL,
 @Cancelamento_Acrescimo decimal(18,4) = NULL,
-@OrdemAplicacao varchar(255) = NULL,
+@OrdemAplicacao varchar(10) = NULL,
 @NomeAdquirente varchar(255) = NULL,
 @CPF_CNPJ varchar(255) = NULL,
-@p16 decimal(18,4) = NULL,
 @cupom_fiscal bit = NULL,
 @ConfigDiaECF datetime = NULL,
-@arzCaixa decimal(18,4) = NULL,
-@arzLoja decimal(18,4) = NULL,
-@NumeroECF decimal(18,4) = NULL,
-@GNF decimal(18,4) = NULL,
-@GRG decimal(18,4) = NULL,
-@CDC decimal(18,4) = NULL,
+@arzCaixa int = NULL,
+@arzLoja int = NULL,
+@NumeroECF int = NULL,
+@GNF int = NULL,
+@GRG varchar(20) = NULL,
+@CDC varchar(100) = NULL,
 @SimboloReferente varchar(255) = NULL,
-@Booleano bit = NULL,
+@Sangria bit = NULL,
 @Suprimento bit = NULL,
 @Dinheiro decimal(18,4) = NULL,
 @Cheque decimal(18,4) = NULL,
@@ -9348,26 +9893,39 @@ CREATE PROCEDURE [ECF_Log_Insert]
 @ContraVale decimal(18,4) = NULL,
 @Pendura decimal(18,4) = NULL,
 @Cortesia decimal(18,4) = NULL,
-@Booleano2 bit = NULL,
-@Booleano3 bit = NULL,
-@Booleano4 bit = NULL,
-@Booleano5 bit = NULL,
-@codigo_cliente decimal(18,4) = NULL,
-@loja_cliente decimal(18,4) = NULL,
+@PED bit = NULL,
+@CNFM bit = NULL,
+@Emitido bit = NULL,
+@NFe bit = NULL,
+@codigo_cliente int = NULL,
+@loja_cliente int = NULL,
 @chave_nfe varchar(255) = NULL,
 @DataCaixa datetime = NULL,
-@Periodo decimal(18,4) = NULL,
-@num_cupom varchar(255) = NULL,
+@Periodo varchar(100) = NULL,
+@num_cupom varchar(100) = NULL,
 @Num_Serie_NF decimal(18,4) = NULL,
-@Nun_Serie_nf decimal(18,4) = NULL,
 @Nat_Op varchar(255) = NULL,
-@GeraMD5AnexoIII varchar(255) = NULL,
-@TIPO_EMISSAO datetime = NULL,
-@p50 varchar(255) = NULL,
-@Booleano6 bit = NULL,
-@TotalDocumento decimal(18,4) = NULL
+@InfoComplementar varchar(4000) = NULL,
+@TipoEmissao int = NULL,
+@ProtocoloVazio varchar(255) = NULL,
+@GravarEmMoviment bit = NULL,
+@nomeSetorVenda varchar(100) = NULL,
+@TaxaServico decimal(18,4) = NULL,
+@GuidNFe varchar(50) = NULL,
+@TipoNota int = NULL,
+@NFCe bit = NULL,
+@GuidVenda varchar(50) = NULL,
+@RateioRealizado bit = NULL,
+@ProtocoloSefaz varchar(100) = NULL,
+@StatusNFCe int = NULL,
+@SAT bit = NULL,
+@ChaveCFe varchar(255) = NULL,
+@Frete decimal(18,4) = NULL
 AS
-INSERT INTO [ECF Log] ([Nº Serie ECF], [CCF], [coo], [SUBTOTAL DOCUMENTO], [DESCONTO SUBTOTAL], [Acrescimo Subtotal], [Total Documento], [Cancelado], [Cancelamento Acrescimo], [CPF/CNPJ], [cupom fiscal], [Suprimento], [chave_nfe], [num_cupom], [Num_Serie_NF], [TIPO EMISSAO]) VALUES (@Nº_Serie_ECF, @CCF, @coo, @SUBTOTAL_DOCUMENTO, @DESCONTO_SUBTOTAL, @Acrescimo_Subtotal, @Total_Documento, @Cancelado, @Cancelamento_Acrescimo, @CPF_CNPJ, @cupom_fiscal, @Suprimento, @chave_nfe, @num_cupom, @Num_Serie_NF, @TIPO_EMISSAO)
+-- the till's log of one fiscal document (ECF receipt, NFC-e, SAT, NF-e), in 012's logECF order; moved to [ECF Log] at the register's closing
+-- unused: @ProtocoloVazio (always sent empty; the authorization protocol comes in @ProtocoloSefaz)
+INSERT INTO [ECF Log Local] ([Nº Serie ECF], [CCF], [coo], [Data/Hora Emissao], [SUBTOTAL DOCUMENTO], [DESCONTO SUBTOTAL], [TipoDesconto], [Acrescimo Subtotal], [TipoAcrescimo], [Total Documento], [Cancelado], [CancelamentoAcrescimo], [OrdemAplicacaoDesconto_Acrescimo], [NomeAdquirente], [CPF/CNPJ], [cupom fiscal], [DATA MOVIMENTO], [nº caixa], [Nº Loja], [Nº ECF], [GNF], [GRG], [CDC], [SimboloReferente], [Sangria], [Suprimento], [Dinheiro], [Cheque], [Cartao], [Ticket], [ContraVale], [Assinada], [Cortesia], [PED], [cnfm], [Emitido], [nf-e], [codigo_cliente], [loja_cliente], [chave_nfe], [DataCaixa], [Data Caixa], [Período], [num_cupom], [Num_Serie_NF], [Nat_OP], [InfoComplementar], [Tipo_Emissao], [Gravar em moviment], [nomeSetorVenda], [TaxaServico], [GuidNFe], [TipoNota], [NFCe], [GuidVenda], [flgRateioRealizado], [Protocolo_NFe], [statusnfce], [SAT], [chaveCFe], [Frete], [Loja])
+VALUES (@Nº_Serie_ECF, @CCF, @coo, @hrEmissao, @SUBTOTAL_DOCUMENTO, @DESCONTO_SUBTOTAL, @TipoDesconto, @Acrescimo_Subtotal, @TipoAcrescimo, @Total_Documento, @Cancelado, @Cancelamento_Acrescimo, @OrdemAplicacao, @NomeAdquirente, @CPF_CNPJ, @cupom_fiscal, @ConfigDiaECF, @arzCaixa, @arzLoja, @NumeroECF, @GNF, @GRG, @CDC, @SimboloReferente, @Sangria, @Suprimento, @Dinheiro, @Cheque, @Cartao, @Ticket, @ContraVale, @Pendura, @Cortesia, @PED, @CNFM, @Emitido, @NFe, @codigo_cliente, @loja_cliente, @chave_nfe, @DataCaixa, @DataCaixa, @Periodo, @num_cupom, @Num_Serie_NF, @Nat_Op, @InfoComplementar, @TipoEmissao, @GravarEmMoviment, @nomeSetorVenda, @TaxaServico, @GuidNFe, @TipoNota, @NFCe, @GuidVenda, @RateioRealizado, @ProtocoloSefaz, @StatusNFCe, @SAT, @ChaveCFe, @Frete, @arzLoja)
 GO
 CREATE PROCEDURE [ECF_Log_Item_Insert]
 @Nº_Serie_ECF_1 varchar(255) = NULL,
@@ -9377,15 +9935,16 @@ CREATE PROCEDURE [ECF_Log_Item_Insert]
 @Numero_Item_5 int = NULL,
 @Código_Item_6 float = NULL,
 @Nome_Item_7 varchar(255) = NULL,
-@Quantidade_8 float = NULL,
+@Quantidade_8 decimal(18,4) = NULL,
 @Unidade_9 varchar(255) = NULL,
 @Valor_Unitario_10 decimal(18,4) = NULL,
 @Desconto_11 decimal(18,4) = NULL,
 @Acrescimo_12 decimal(18,4) = NULL,
 @Valor_Liquido_13 decimal(18,4) = NULL,
+@Aliquota_14 decimal(18,4) = NULL,
 @Tributo_15 varchar(255) = NULL,
 @Cancelado_16 varchar(255) = NULL,
-@Quantidade_Cancelada_17 float = NULL,
+@Quantidade_Cancelada_17 decimal(18,4) = NULL,
 @Valor_Cancelado_18 decimal(18,4) = NULL,
 @Cancelamento_Acrescimo_19 decimal(18,4) = NULL,
 @Decimal_Quantidade_20 int = NULL,
@@ -9400,54 +9959,59 @@ CREATE PROCEDURE [ECF_Log_Item_Insert]
 @CFOP_29 varchar(255) = NULL,
 @CST_30 varchar(255) = NULL,
 @NFe_31 bit = NULL,
-@ValorPIS decimal(18,4) = NULL,
-@BaseCalculoPIS decimal(18,4) = NULL,
-@CST_PIS_32 varchar(255) = NULL,
-@PIS_TIPO_CALCULO_33 varchar(255) = NULL,
+@CST_PIS_32 varchar(10) = NULL,
+@PIS_TIPO_CALCULO_33 varchar(20) = NULL,
 @PIS_VALOR_34 decimal(18,4) = NULL,
 @PIS_PERCENTUAL_35 decimal(18,4) = NULL,
-@TIPO_ITEM_36 varchar(255) = NULL,
-@CST_COFINS_37 varchar(255) = NULL,
-@COFINS_TIPO_CALCULO_38 varchar(255) = NULL,
+@TIPO_ITEM_36 varchar(10) = NULL,
+@CST_COFINS_37 varchar(10) = NULL,
+@COFINS_TIPO_CALCULO_38 varchar(20) = NULL,
 @COFINS_VALOR_39 decimal(18,4) = NULL,
 @COFINS_PERCENTUAL_40 decimal(18,4) = NULL,
-@TIPO_EMISSAO_42 bit = NULL,
+@PER_REDUCAO_BC_ICMS_41 decimal(18,4) = NULL,
+@TIPO_EMISSAO_42 int = NULL,
 @CSOSN bit = NULL,
 @BC_ICMSST_Entrada decimal(18,4) = NULL,
 @Valor_ICMSST_Entrada decimal(18,4) = NULL,
 @Cod_Fornecedor_ST int = NULL,
 @NF_Fornec_ST varchar(255) = NULL,
-@Serie_NF_ST varchar(255) = NULL,
+@Serie_NF_ST varchar(20) = NULL,
 @Gravar_em_Moviment_49 bit = NULL,
 @GuidNfe varchar(50) = NULL,
 @Frete decimal(18,4) = NULL,
 @Seguro decimal(18,4) = NULL,
-@Aliquota_14 decimal(18,4) = NULL,
 @BaseCalculoICMS decimal(18,4) = NULL,
 @BaseCalculoFinalICMS decimal(18,4) = NULL,
 @ValorICMS decimal(18,4) = NULL,
-@PER_REDUCAO_BC_ICMS_41 decimal(18,4) = NULL,
 @AliquotaCredito decimal(18,4) = NULL,
 @CreditoICMS decimal(18,4) = NULL,
 @BaseCalcCOFINS decimal(18,4) = NULL,
 @ValorCOFINS decimal(18,4) = NULL,
+@ValorPIS decimal(18,4) = NULL,
+@BaseCalculoPIS decimal(18,4) = NULL,
 @MovimentaEstoque bit = NULL,
-@GuidVenda varchar(50) = NULL
+@NFCe bit = NULL,
+@GuidVenda varchar(50) = NULL,
+@SAT bit = NULL
 AS
-INSERT INTO [ECF Log] ([Nº Serie ECF], [Nº ECF], [coo], [CCF], [Numero Item], [ITEM], [Nome Item], [Quantidade], [Unidade], [Valor Unitario], [Desconto], [Acrescimo], [Valor Liquido], [Tributo], [Cancelado], [Quantidade Cancelada], [Valor Cancelado], [Cancelamento Acrescimo], [Decimal Quantidade], [Decimal Valor], [DATA MOVIMENTO], [Data Hora Venda], [nº caixa], [Nº Loja], [cupom fiscal], [PED], [cnfm], [CFOP], [CST], [nf-e], [ValorPIS], [BaseCalculoPIS], [CST PIS], [PIS PERCENTUAL], [TIPO ITEM], [CST COFINS], [COFINS TIPO CALCULO], [COFINS VALOR], [COFINS PERCENTUAL], [TIPO EMISSAO], [CSOSN], [BC_ICMSST_Entrada], [Cod_Fornecedor_ST], [NF_Fornec_ST], [Num_Serie_NF], [Gravar em Moviment], [GuidNfe], [Frete], [Seguro], [Aliquota], [BaseCalculoFinalICMS], [ValorICMS], [PER REDUCAO BC ICMS], [AliquotaCredito], [CreditoICMS], [BaseCalcCOFINS], [MovimentaEstoque], [GuidVenda]) VALUES (@Nº_Serie_ECF_1, @Nº_ECF_2, @COO_3, @CCF_4, @Numero_Item_5, @Código_Item_6, @Nome_Item_7, @Quantidade_8, @Unidade_9, @Valor_Unitario_10, @Desconto_11, @Acrescimo_12, @Valor_Liquido_13, @Tributo_15, @Cancelado_16, @Quantidade_Cancelada_17, @Valor_Cancelado_18, @Cancelamento_Acrescimo_19, @Decimal_Quantidade_20, @Decimal_Valor_21, @Data_Movimento_22, @Data_Hora_Venda_23, @Nº_Caixa_24, @Nº_Loja_25, @Cupom_Fiscal_26, @PED_27, @CNFM_28, @CFOP_29, @CST_30, @NFe_31, @ValorPIS, @BaseCalculoPIS, @CST_PIS_32, @PIS_PERCENTUAL_35, @TIPO_ITEM_36, @CST_COFINS_37, @COFINS_TIPO_CALCULO_38, @COFINS_VALOR_39, @COFINS_PERCENTUAL_40, @TIPO_EMISSAO_42, @CSOSN, @BC_ICMSST_Entrada, @Cod_Fornecedor_ST, @NF_Fornec_ST, @Serie_NF_ST, @Gravar_em_Moviment_49, @GuidNfe, @Frete, @Seguro, @Aliquota_14, @BaseCalculoICMS, @ValorICMS, @PER_REDUCAO_BC_ICMS_41, @AliquotaCredito, @CreditoICMS, @BaseCalcCOFINS, @MovimentaEstoque, @GuidVenda)
+-- the till's log of one item of a fiscal document, in 012's GravaLogItemECF order (065's NF-e sends the same by these names); moved to [ECF Item Log] at the register's closing
+INSERT INTO [ECF Item Log Local] ([Nº Serie ECF], [Nº ECF], [COO], [CCF], [Numero Item], [Código Item], [Nome Item], [Quantidade], [Unidade], [Valor Unitario], [DESCONTO], [ACRESCIMO], [Valor Liquido], [Aliquota], [Tributo], [Cancelado], [Quantidade Cancelada], [Valor Cancelado], [Cancelamento Acrescimo], [Decimal Quantidade], [Decimal Valor], [Data Movimento], [Data Hora Venda], [Nº Caixa], [Nº Loja], [Cupom Fiscal], [PED], [CNFM], [CFOP], [CST], [NF-e], [CST_PIS], [PIS_TIPO_CALCULO], [PIS_VALOR], [PIS], [TIPO_ITEM], [CST_COFINS], [COFINS_TIPO_CALCULO], [COFINS_VALOR], [COFINS], [RED_BASE_ICMS], [TIPO_EMISSAO], [CSOSN], [BC_ICMSST_Entrada], [Valor_ICMSST_Entrada], [Cod_Fornecedor_ST], [NF_Fornec_ST], [Serie_NF_ST], [Gravar em moviment], [GuidNfe], [Frete], [Seguro], [BaseCalculoICMS], [BaseCalculoFinalICMS], [ValorICMS], [AliquotaCredito], [CreditoICMS], [BaseCalcCOFINS], [ValorCOFINS], [ValorPIS], [BaseCalculoPIS], [MovimentaEstoque], [NFCe], [GuidVenda], [SAT])
+VALUES (@Nº_Serie_ECF_1, @Nº_ECF_2, @COO_3, @CCF_4, @Numero_Item_5, @Código_Item_6, @Nome_Item_7, @Quantidade_8, @Unidade_9, @Valor_Unitario_10, @Desconto_11, @Acrescimo_12, @Valor_Liquido_13, @Aliquota_14, @Tributo_15, @Cancelado_16, @Quantidade_Cancelada_17, @Valor_Cancelado_18, @Cancelamento_Acrescimo_19, @Decimal_Quantidade_20, @Decimal_Valor_21, @Data_Movimento_22, @Data_Hora_Venda_23, @Nº_Caixa_24, @Nº_Loja_25, @Cupom_Fiscal_26, @PED_27, @CNFM_28, @CFOP_29, @CST_30, @NFe_31, @CST_PIS_32, @PIS_TIPO_CALCULO_33, @PIS_VALOR_34, @PIS_PERCENTUAL_35, @TIPO_ITEM_36, @CST_COFINS_37, @COFINS_TIPO_CALCULO_38, @COFINS_VALOR_39, @COFINS_PERCENTUAL_40, @PER_REDUCAO_BC_ICMS_41, @TIPO_EMISSAO_42, @CSOSN, @BC_ICMSST_Entrada, @Valor_ICMSST_Entrada, @Cod_Fornecedor_ST, @NF_Fornec_ST, @Serie_NF_ST, @Gravar_em_Moviment_49, @GuidNfe, @Frete, @Seguro, @BaseCalculoICMS, @BaseCalculoFinalICMS, @ValorICMS, @AliquotaCredito, @CreditoICMS, @BaseCalcCOFINS, @ValorCOFINS, @ValorPIS, @BaseCalculoPIS, @MovimentaEstoque, @NFCe, @GuidVenda, @SAT)
 GO
 CREATE PROCEDURE [ECF_Log_Item_Update]
 @Nº_Serie_ECF varchar(255) = NULL,
-@NumeroECF decimal(18,4) = NULL,
+@NumeroECF int = NULL,
 @coo int = NULL,
 @Numero_Item int = NULL,
 @Cancelado varchar(255) = NULL
 AS
-UPDATE [ECF Log] SET [coo] = @coo, [Cancelado] = @Cancelado WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [Numero Item] = @Numero_Item
+-- the cancelled item of the document (serial, ECF number, COO, item), in the till's log or, once the register closed, in the main one
+UPDATE [ECF Item Log Local] SET [Cancelado] = @Cancelado WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [Nº ECF] = @NumeroECF AND [COO] = @coo AND [Numero Item] = @Numero_Item
+UPDATE [ECF Item Log] SET [Cancelado] = @Cancelado WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [Nº ECF] = @NumeroECF AND [COO] = @coo AND [Numero Item] = @Numero_Item
 GO
 CREATE PROCEDURE [ECF_Log_Update]
 @Nº_Serie_ECF varchar(255) = NULL,
-@NumeroECF decimal(18,4) = NULL,
+@NumeroECF int = NULL,
 @coo int = NULL,
 @Cancelado varchar(255) = NULL,
 @cnfm bit = NULL,
@@ -9455,7 +10019,9 @@ CREATE PROCEDURE [ECF_Log_Update]
 @NFCe bit = NULL,
 @SAT bit = NULL
 AS
-UPDATE [ECF Log] SET [coo] = @coo, [Cancelado] = @Cancelado, [cnfm] = @cnfm, [PED] = @PED, [NFCe] = @NFCe WHERE [Nº Serie ECF] = @Nº_Serie_ECF
+-- the cancelled document (serial, ECF number, COO) of the kind given, in the till's log or, once the register closed, in the main one
+UPDATE [ECF Log Local] SET [Cancelado] = @Cancelado WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [Nº ECF] = @NumeroECF AND [coo] = @coo AND ISNULL([cnfm], 0) = @cnfm AND ISNULL([PED], 0) = @PED AND ISNULL([NFCe], 0) = @NFCe AND ISNULL([SAT], 0) = @SAT
+UPDATE [ECF Log] SET [Cancelado] = @Cancelado WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [Nº ECF] = @NumeroECF AND [coo] = @coo AND ISNULL([cnfm], 0) = @cnfm AND ISNULL([PED], 0) = @PED AND ISNULL([NFCe], 0) = @NFCe
 GO
 CREATE PROCEDURE [ECFs_em_Uso_Delete]
 @Nome_Caixa varchar(255) = NULL
@@ -9463,36 +10029,42 @@ AS
 DELETE FROM [ECFs em Uso] WHERE [Nome Caixa] = @Nome_Caixa
 GO
 CREATE PROCEDURE [ECFs_em_Uso_Select]
+@Nome_Caixa varchar(255) = NULL
 AS
-SELECT * FROM [ECFs em Uso]
+-- the day this PC's ECF is in use for
+SELECT * FROM [ECFs em Uso] WHERE [Nome Caixa] = @Nome_Caixa
 GO
 CREATE PROCEDURE [ECFs_Insert]
 @Numero_ECF int = NULL,
 @SERIE_ECF varchar(255) = NULL,
-@CaixaNumero decimal(18,4) = NULL,
+@CaixaNumero int = NULL,
 @ConfigCNPJ varchar(255) = NULL,
 @modelo_ecf varchar(255) = NULL,
 @marca_ecf varchar(255) = NULL,
-@tipo_ecf int = NULL,
-@VersaoSBEcf varchar(255) = NULL,
-@Data_Hora_Estoque datetime = NULL,
+@tipo_ecf varchar(20) = NULL,
+@VersaoSBEcf varchar(20) = NULL,
+@DataHoraInstalacaoSB datetime = NULL,
 @ConfigIE varchar(255) = NULL,
-@cnieeEcf varchar(255) = NULL
+@cnieeEcf varchar(20) = NULL
 AS
-INSERT INTO [ECFs] ([Numero ECF], [SERIE ECF], [modelo ecf], [marca ecf], [tipo ecf], [Data/Hora Estoque]) VALUES (@Numero_ECF, @SERIE_ECF, @modelo_ecf, @marca_ecf, @tipo_ecf, @Data_Hora_Estoque)
+-- the fiscal printer the till uses, with the store's CNPJ and IE and its basic software's version and installation time
+INSERT INTO [ECFs] ([Numero ECF], [SERIE ECF], [Nº Caixa], [Cnpj], [modelo ecf], [marca ecf], [tipo ecf], [versao do sb], [DATA/HORA INSTALACAO SB], [IE], [CNIEE])
+VALUES (@Numero_ECF, @SERIE_ECF, @CaixaNumero, @ConfigCNPJ, @modelo_ecf, @marca_ecf, @tipo_ecf, @VersaoSBEcf, @DataHoraInstalacaoSB, @ConfigIE, @cnieeEcf)
 GO
 CREATE PROCEDURE [ECFs_Update]
 @Numero_ECF int = NULL,
 @SERIE_ECF varchar(255) = NULL,
-@CaixaNumero decimal(18,4) = NULL,
+@CaixaNumero int = NULL,
 @ConfigCNPJ varchar(255) = NULL,
 @modelo_ecf varchar(255) = NULL,
 @marca_ecf varchar(255) = NULL,
-@tipo_ecf int = NULL,
-@VersaoSBEcf varchar(255) = NULL,
-@Data_Hora_Estoque datetime = NULL
+@tipo_ecf varchar(20) = NULL,
+@VersaoSBEcf varchar(20) = NULL,
+@DataHoraInstalacaoSB datetime = NULL,
+@ConfigIE varchar(255) = NULL
 AS
-UPDATE [ECFs] SET [SERIE ECF] = @SERIE_ECF, [modelo ecf] = @modelo_ecf, [marca ecf] = @marca_ecf, [tipo ecf] = @tipo_ecf, [Data/Hora Estoque] = @Data_Hora_Estoque WHERE [Numero ECF] = @Numero_ECF
+UPDATE [ECFs] SET [Numero ECF] = @Numero_ECF, [Nº Caixa] = @CaixaNumero, [Cnpj] = @ConfigCNPJ, [modelo ecf] = @modelo_ecf, [marca ecf] = @marca_ecf, [tipo ecf] = @tipo_ecf, [versao do sb] = @VersaoSBEcf, [DATA/HORA INSTALACAO SB] = @DataHoraInstalacaoSB, [IE] = @ConfigIE
+WHERE [SERIE ECF] = @SERIE_ECF
 GO
 CREATE PROCEDURE [Entrega_Consulta_Status_PedidoOnline]
 @CodigoIntegracao int = NULL,
@@ -9593,18 +10165,21 @@ AS
 UPDATE [Estoque Cadastro] SET [Nome Estoque] = @NomeEstoque, [Operador] = @Operador, [Data Atualização] = @DataAtualizacao WHERE [Código Estoque] = @CodigoEstoque AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Baixa_Estoque]
-@COD_PROD varchar(255) = NULL,
-@p2 decimal(18,4) = NULL,
+@Produto float = NULL,
+@Quantidade decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the sold (or lent) quantity leaves the product's stock in the store
+UPDATE [Estoque] SET [Quantidade Estoque] = ISNULL([Quantidade Estoque], 0) - @Quantidade WHERE [Código Produto] = @Produto AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Baixa_Estoque_Auxiliar]
-@Produto varchar(255) = NULL,
+@Produto float = NULL,
 @Quantidade decimal(18,4) = NULL,
-@Auxiliar decimal(18,4) = NULL
+@Auxiliar decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque]
+-- the sold quantity leaves the auxiliary stock (@Auxiliar) the terminal sells from
+UPDATE [Estoque Auxiliar] SET [Quantidade Estoque] = ISNULL([Quantidade Estoque], 0) - @Quantidade WHERE [Código Produto] = @Produto AND [Código Estoque] = @Auxiliar AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Inserir_Registro_01_30]
 @Código int = NULL,
@@ -9743,13 +10318,16 @@ CREATE PROCEDURE [Estoque_Inserir_Registro_01_30]
 @IndicadorIncentivoFiscal bit = NULL,
 @NaturezaOperacaoISSQN varchar(255) = NULL
 AS
-INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Quantidade Estoque], [Quantidade Mínima], [Unidade], [Produto Composto], [Data Atualização], [Operador], [Grupo], [Subgrupo], [Não exibir no cardápio], [Preço Venda], [Preço Compra], [Fornecedor], [Local Impressão], [Unidade Compra], [Tecla Terminal], [Pesável], [Processado], [Imposto], [Código Referência], [Auditoria], [Cobrar Serviço], [Cobrar Consumação], [Tributo], [setor], [Validade1], [Validade2], [Receita], [Loja], [Descrição Produto], [Margem Lucro], [Texto Fiscal], [Texto Botão Touch], [Permitir Venda Fracionada], [Complemento], [Desconto Automatico], [CFOP], [CST], [CSOSN_Entrada], [IPI], [Redução ICMS], [Exige Observação], [Tributo Compra], [Tempo Adicional Entrega], [Estoque OnLine], [Inventario no Fechamento], [Medidor Fluxo Digitot], [Integracao Chopp Control], [ProdutoHappyHour], [Abate Produto Happy Hour], [Codigo Happy Hour], [Menor de Idade], [Texto Botao Pocket], [Bloquear Preço], [Atualizacao Preço], [Novo Preço], [IAT], [IPPT], [Data Atualização não Exibir no Cardápio], [Atualização não Exibir no Cardápio], [Periodicidade Inventario], [Ordem Touch], [Ordem Mais Vendidos], [Código Fornecedor], [Nao Vendavel], [Promo Habilitado], [Promo Data Inicio], [Promo Data Fim], [Promo Hora Inicio], [Promo Hora Fim], [Promo Domingo], [Promo Segunda], [Promo Terça], [Promo Quarta], [Promo Quinta], [Promo Sexta], [Promo Sabado], [Promo Preço], [Promo Percentual], [Vender Apenas em Promo], [Exibe Adicional], [Exibe Adicional em Cascata], [Um Adicional], [Nao Vender Adicional], [Quantidade Maxima Adicionais], [COD_NCM], [Contabilizar_Ticket_medio], [linha_wisr], [PIS], [COFINS], [Quantidade Minima Adicionais], [TIPO_ITEM], [PIS_Tipo_Calculo], [CST_PIS], [COFINS_TIPO_CALCULO], [CST_COFINS], [CST_CSOSN_Venda], [CSOSN], [PIS_Tipo_Calculo_Entrada], [CST_PIS_Entrada], [COFINS_Tipo_Calculo_Entrada], [CST_COFINS_Entrada], [ExibirComoAdicional], [CodigoExportacao], [UtilizaCodigoBarras], [ExibirComoHappyHour], [CodigoNaturezaReceita], [CodServicoAbrasf], [ExigibilidadeISS], [IndicadorIncentivoFiscal], [NaturezaOperacaoISSQN]) VALUES (@Código, @Produto, @QtdeEstoque, @QtdeMinima, @UnidadeVenda, @Composto, GETDATE(), @Operador, @Grupo, @Subgrupo, @Não_exibir_no_cardápio, @Preço_Venda, @Preço_Compra, @Fornecedor, @Local_Impressão, @Unidade_Compra, @Tecla_Terminal, @Pesável, @Processado, @Imposto, @Código_Referência, @Auditoria, @Cobrar_Serviço, @Cobrar_Consumação, @Tributo, @setor, @Validade1, @Validade2, @Receita, @Loja, @Descrição_Produto, @Margem_Lucro, @Texto_Fiscal, @Texto_Botão_Touch, @Permitir_Venda_Fracionada, @Complemento, @Desconto_Automatico, @CFOP, @CST, @CSOSN_Entrada, @IPI, @Redução_ICMS, @Exige_Observação, @Tributo_Compra, @Tempo_Adicional_Entrega, @Estoque_OnLine, @Inventario_no_Fechamento, @Medidor_Fluxo_Digitot, @Integracao_Chopp_Control, @ProdutoHappyHour, @Abate_Produto_Happy_Hour, @Codigo_Happy_Hour, @Menor_de_Idade, @Texto_Botao_Pocket, @Bloquear_Preço, @Atualizacao_Preço, @Novo_Preço, @IAT, @IPPT, @Data_Atualização_não_Exibir_no_Cardápio, @Atualização_não_Exibir_no_Cardápio, @Periodicidade_Inventario, @Ordem_Touch, @Ordem_Mais_Vendidos, @Código_Fornecedor, @Nao_Vendavel, @Promo_Habilitado, @Promo_Data_Inicio, @Promo_Data_Fim, @Promo_Hora_Inicio, @Promo_Hora_Fim, @Promo_Domingo, @Promo_Segunda, @Promo_Terça, @Promo_Quarta, @Promo_Quinta, @Promo_Sexta, @Promo_Sabado, @Promo_Preço, @Promo_Percentual, @Vender_Apenas_em_Promo, @Exibe_Adicional, @Exibe_Adicional_em_Cascata, @Um_Adicional, @Nao_Vender_Adicional, @Quantidade_Maxima_Adicionais, @COD_NCM, @Contabilizar_Ticket_medio, @linha_wisr, @PIS, @COFINS, @Quantidade_Minima_Adicionais, @TIPO_ITEM, @PIS_Tipo_Calculo, @CST_PIS, @COFINS_TIPO_CALCULO, @CST_COFINS, @CST_CSOSN_Venda, @CSOSN, @PIS_Tipo_Calculo_Entrada, @CST_PIS_Entrada, @COFINS_Tipo_Calculo_Entrada, @CST_COFINS_Entrada, @ExibirComoAdicional, NULLIF(@CodigoExportacao, ''), @UtilizaCodigoBarras, @ExibirComoHappyHour, NULLIF(@CodigoNaturezaReceita, ''), @CodServicoAbrasf, @ExigibilidadeISS, @IndicadorIncentivoFiscal, @NaturezaOperacaoISSQN)
+-- the product register's new product, every value in the column its screen reads back
+INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Quantidade Estoque], [Quantidade Mínima], [Unidade], [Produto Composto], [Data Atualização], [Operador], [Grupo], [Subgrupo], [Não exibir no cardápio], [Preço Venda], [Preço Compra], [Fornecedor], [Local Impressão], [Unidade Compra], [Tecla Terminal], [Pesável], [Processado], [Imposto], [Código Referência], [Auditoria], [Cobrar Serviço], [Cobrar Consumação], [Tributo], [setor], [Validade1], [Validade2], [Receita], [Loja], [Descrição Produto], [Margem Lucro], [Texto Fiscal], [Texto Botão Touch], [Permitir Venda Fracionada], [Complemento], [Desconto Automatico], [CFOP], [CST], [CSOSN_Entrada], [IPI], [Redução ICMS], [Exige Observação], [Tributo Compra], [Tempo Adicional Entrega], [Estoque OnLine], [Inventario no Fechamento], [Medidor Fluxo Digitot], [Integracao Chopp Control], [ProdutoHappyHour], [Abate Produto Happy Hour], [Codigo Happy Hour], [Menor de Idade], [Texto Botao Pocket], [Bloquear Preço], [Atualizacao Preço], [Novo Preço], [IAT], [IPPT], [Data Atualização não Exibir no Cardápio], [Atualização não Exibir no Cardápio], [Periodicidade Inventario], [Ordem Touch], [Ordem Mais Vendidos], [Código Fornecedor], [Nao Vendavel], [Promo Habilitado], [Promo Data Inicio], [Promo Data Fim], [Promo Hora Inicio], [Promo Hora Fim], [Promo Domingo], [Promo Segunda], [Promo Terça], [Promo Quarta], [Promo Quinta], [Promo Sexta], [Promo Sabado], [Promo Preço], [Promo Percentual], [Vender Apenas em Promo], [Exibe Adicional], [Exibe Adicional em Cascata], [Um Adicional], [Nao Vender Adicional], [Quantidade Maxima Adicionais], [COD_NCM], [Contabilizar_Ticket_medio], [linha_wisr], [PIS], [COFINS], [Quantidade Minima Adicionais], [TIPO_ITEM], [PIS_Tipo_Calculo], [CST_PIS], [COFINS_TIPO_CALCULO], [CST_COFINS], [CST_CSOSN_Venda], [CSOSN], [PIS_Tipo_Calculo_Entrada], [CST_PIS_Entrada], [COFINS_Tipo_Calculo_Entrada], [CST_COFINS_Entrada], [ExibirComoAdicional], [CodigoExportacao], [UtilizaCodigoBarras], [ExibirComoHappyHour], [CodigoNaturezaReceita], [CodServicoAbrasf], [ExigibilidadeISS], [IndicadorIncentivoFiscal], [NaturezaOperacaoISSQN], [Dividido por], [Pontos], [Créditos], [Quantidade Venda], [Imprimir Boqueta], [Imprimir Ticket 1 a 1], [Botao Touch Cor 1], [Botao Touch Cor 2], [Botao Touch Cor 3], [Integracao Digitot], [Pontos Para Troca], [Mais Vendidos], [Plano de Contas], [Plano de Contas2], [Imprimir Monitor], [PIS_valor], [COFINS_VALOR], [PER_REDUCAO_BC_ICMS], [CFOP_Venda], [PIS_Valor_Entrada], [PIS_Per_Entrada], [COFINS_Valor_Entrada], [COFINS_Per_Entrada], [PERMITE_NUMIDENTIFICACAO]) VALUES (@Código, @Produto, @QtdeEstoque, @QtdeMinima, @UnidadeVenda, @Composto, GETDATE(), @Operador, @Grupo, @Subgrupo, @Não_exibir_no_cardápio, @Preço_Venda, @Preço_Compra, @Fornecedor, @Local_Impressão, @Unidade_Compra, @Tecla_Terminal, @Pesável, @Processado, @Imposto, @Código_Referência, @Auditoria, @Cobrar_Serviço, @Cobrar_Consumação, @Tributo, @setor, @Validade1, @Validade2, @Receita, @Loja, @Descrição_Produto, @Margem_Lucro, @Texto_Fiscal, @Texto_Botão_Touch, @Permitir_Venda_Fracionada, @Complemento, @Desconto_Automatico, @CFOP, @CST, @CSOSN_Entrada, @IPI, @Redução_ICMS, @Exige_Observação, @Tributo_Compra, @Tempo_Adicional_Entrega, @Estoque_OnLine, @Inventario_no_Fechamento, @Medidor_Fluxo_Digitot, @Integracao_Chopp_Control, @ProdutoHappyHour, @Abate_Produto_Happy_Hour, @Codigo_Happy_Hour, @Menor_de_Idade, @Texto_Botao_Pocket, @Bloquear_Preço, @Atualizacao_Preço, @Novo_Preço, @IAT, @IPPT, @Data_Atualização_não_Exibir_no_Cardápio, @Atualização_não_Exibir_no_Cardápio, @Periodicidade_Inventario, @Ordem_Touch, @Ordem_Mais_Vendidos, @Código_Fornecedor, @Nao_Vendavel, @Promo_Habilitado, @Promo_Data_Inicio, @Promo_Data_Fim, @Promo_Hora_Inicio, @Promo_Hora_Fim, @Promo_Domingo, @Promo_Segunda, @Promo_Terça, @Promo_Quarta, @Promo_Quinta, @Promo_Sexta, @Promo_Sabado, @Promo_Preço, @Promo_Percentual, @Vender_Apenas_em_Promo, @Exibe_Adicional, @Exibe_Adicional_em_Cascata, @Um_Adicional, @Nao_Vender_Adicional, @Quantidade_Maxima_Adicionais, @COD_NCM, @Contabilizar_Ticket_medio, @linha_wisr, @PIS, @COFINS, @Quantidade_Minima_Adicionais, @TIPO_ITEM, @PIS_Tipo_Calculo, @CST_PIS, @COFINS_TIPO_CALCULO, @CST_COFINS, @CST_CSOSN_Venda, @CSOSN, @PIS_Tipo_Calculo_Entrada, @CST_PIS_Entrada, @COFINS_Tipo_Calculo_Entrada, @CST_COFINS_Entrada, @ExibirComoAdicional, NULLIF(@CodigoExportacao, ''), @UtilizaCodigoBarras, @ExibirComoHappyHour, NULLIF(@CodigoNaturezaReceita, ''), @CodServicoAbrasf, @ExigibilidadeISS, @IndicadorIncentivoFiscal, @NaturezaOperacaoISSQN, @Fator, @PontosFidelidade, @CreditosPromoter, @QtdeMaximaVenda, @Boqueta, @Ticket1a1, @Color1, @Color2, @Color3, @Digitot, @PontoDeTroca, @MaisVendido, @Plano1, @Plano2, @ImprimeScreen, @AliquotaPISValor, @AliquotaCOFINSValor, @RedBaseICMS, @CFOP_Entrada, @AliquotaPISValorEntrada, @AliquotaPISPerEntrada, @AliquotaCOFINSValorEntrada, @AliquotaCOFINSPerEntrada, @PermitirIdentificacao)
 GO
 CREATE PROCEDURE [Estoque_Seleciona_Compos_Produto]
 @ProdutoNivel_1 decimal(18,4) = NULL,
 @Loja int = NULL,
 @Estoque_OnLine bit = NULL
 AS
+-- the components of the composed product, each with its quantity per unit sold
+-- unused: @Estoque_OnLine (the composed product's own online-stock flag; its components are deducted either way)
 SELECT [Código Composição], [Quantidade] FROM [Composições] WHERE [Código Composto] = @ProdutoNivel_1 AND [LOJA] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Terminais_Carrega_Grade]
@@ -9832,51 +10410,51 @@ CREATE PROCEDURE [Estoque_Update_Registro_01_30]
 @Nome_Produto varchar(255) = NULL,
 @Data_Atualização datetime = NULL,
 @Operador varchar(255) = NULL,
-@Estoque decimal(18,4) = NULL,
+@Quantidade_Estoque decimal(18,4) = NULL,
 @Quantidade_Mínima decimal(18,4) = NULL,
-@UnidadeVenda varchar(255) = NULL,
+@Unidade varchar(255) = NULL,
 @Grupo varchar(255) = NULL,
 @Subgrupo varchar(255) = NULL,
 @Produto_Composto bit = NULL,
 @Não_exibir_no_cardápio bit = NULL,
 @Preço_Venda decimal(18,4) = NULL,
 @Preço_Compra decimal(18,4) = NULL,
-@FornNomeAnt varchar(255) = NULL,
+@Fornecedor varchar(255) = NULL,
 @Local_Impressão varchar(255) = NULL,
-@Fator decimal(18,4) = NULL,
+@Dividido_por decimal(18,4) = NULL,
 @Unidade_Compra varchar(255) = NULL,
 @Tecla_Terminal varchar(255) = NULL,
 @Pesável bit = NULL,
 @Processado bit = NULL,
-@UcDadosFiscais1 decimal(18,4) = NULL,
-@RefAnt varchar(255) = NULL,
+@Imposto decimal(18,4) = NULL,
+@Código_Referência varchar(255) = NULL,
 @Auditoria bit = NULL,
 @Cobrar_Serviço bit = NULL,
 @Cobrar_Consumação bit = NULL,
-@PontosFidelidade decimal(18,4) = NULL,
-@UcDadosFiscais12 varchar(255) = NULL,
+@Pontos decimal(18,4) = NULL,
+@Tributo varchar(255) = NULL,
 @setor varchar(255) = NULL,
 @Validade1 varchar(255) = NULL,
 @Validade2 varchar(255) = NULL,
 @Receita varchar(255) = NULL,
-@CreditosPromoter decimal(18,4) = NULL,
+@Créditos decimal(18,4) = NULL,
 @Quantidade_Venda decimal(18,4) = NULL,
 @Descrição_Produto varchar(255) = NULL,
 @Margem_Lucro decimal(18,4) = NULL,
-@UcDadosFiscais13 varchar(255) = NULL,
+@Texto_Fiscal varchar(255) = NULL,
 @Texto_Botão_Touch varchar(255) = NULL,
 @CodigoProduto int = NULL,
 @Loja int = NULL,
 @Permitir_Venda_Fracionada bit = NULL,
-@Imprimir_Boqueta varchar(255) = NULL,
-@Imprimir_Ticket_1_a_1 varchar(255) = NULL,
-@ChkComplemento bit = NULL,
+@Imprimir_Boqueta bit = NULL,
+@Imprimir_Ticket_1_a_1 bit = NULL,
+@Complemento bit = NULL,
 @Desconto_Automatico decimal(18,4) = NULL,
-@ColorEdit1 varchar(255) = NULL,
-@ColorEdit2 varchar(255) = NULL,
-@ColorEdit3 varchar(255) = NULL,
-@CfopCompra decimal(18,4) = NULL,
-@PilotoFiscal varchar(255) = NULL,
+@Color1 varchar(255) = NULL,
+@Color2 varchar(255) = NULL,
+@Color3 varchar(255) = NULL,
+@CFOP varchar(50) = NULL,
+@CST varchar(100) = NULL,
 @IsCsosn bit = NULL,
 @IPI decimal(18,4) = NULL,
 @Redução_ICMS decimal(18,4) = NULL,
@@ -9884,9 +10462,9 @@ CREATE PROCEDURE [Estoque_Update_Registro_01_30]
 @Tributo_Compra varchar(255) = NULL,
 @Tempo_Adicional_Entrega int = NULL,
 @Estoque_OnLine bit = NULL,
-@p56 bit = NULL,
-@Inventario bit = NULL,
-@Digitot bit = NULL,
+@ProdutoAtivoWEB bit = NULL,
+@Inventario_no_Fechamento bit = NULL,
+@Integracao_Digitot bit = NULL,
 @Medidor_Fluxo_Digitot varchar(255) = NULL,
 @Integracao_Chopp_Control bit = NULL,
 @ProdutoHappyHour varchar(255) = NULL,
@@ -9894,22 +10472,22 @@ CREATE PROCEDURE [Estoque_Update_Registro_01_30]
 @Codigo_Happy_Hour int = NULL,
 @Menor_de_Idade bit = NULL,
 @Texto_Botao_Pocket varchar(255) = NULL,
-@PontoDesconto decimal(18,4) = NULL,
+@Pontos_Para_Troca decimal(18,4) = NULL,
 @Bloquear_Preço decimal(18,4) = NULL,
 @Atualizacao_Preço datetime = NULL,
 @Novo_Preço decimal(18,4) = NULL,
-@UcDadosFiscais14 varchar(255) = NULL,
-@UcDadosFiscais15 varchar(255) = NULL,
+@IAT varchar(255) = NULL,
+@IPPT varchar(255) = NULL,
 @Data_Atualização_não_Exibir_no_Cardápio datetime = NULL,
 @Atualização_não_Exibir_no_Cardápio bit = NULL,
 @Periodicidade_Inventario varchar(255) = NULL,
-@OrdemSubgrupo decimal(18,4) = NULL,
-@MaisVendido bit = NULL,
+@Ordem_Touch int = NULL,
+@Mais_Vendidos bit = NULL,
 @Ordem_Mais_Vendidos int = NULL,
-@Plano1 varchar(255) = NULL,
-@Plano2 varchar(255) = NULL,
+@Plano_de_Contas varchar(255) = NULL,
+@Plano_de_Contas2 varchar(255) = NULL,
 @Imprimir_Monitor bit = NULL,
-@FornAnt decimal(18,4) = NULL,
+@Código_Fornecedor int = NULL,
 @Nao_Vendavel bit = NULL,
 @Promo_Habilitado bit = NULL,
 @Promo_Data_Inicio datetime = NULL,
@@ -9925,68 +10503,76 @@ CREATE PROCEDURE [Estoque_Update_Registro_01_30]
 @Promo_Sabado bit = NULL,
 @Promo_Preço decimal(18,4) = NULL,
 @Promo_Percentual decimal(18,4) = NULL,
-@VenderEmPromocao bit = NULL,
+@Vender_Apenas_em_Promo bit = NULL,
 @Exibe_Adicional bit = NULL,
 @Exibe_Adicional_em_Cascata bit = NULL,
 @Um_Adicional bit = NULL,
 @Nao_Vender_Adicional bit = NULL,
 @Quantidade_Maxima_Adicionais decimal(18,4) = NULL,
-@UcDadosFiscais16 varchar(255) = NULL,
+@COD_NCM varchar(20) = NULL,
 @Contabilizar_Ticket_medio bit = NULL,
 @linha_wisr varchar(255) = NULL,
-@AliquotaPISPer decimal(18,4) = NULL,
-@AliquotaCOFINSPer decimal(18,4) = NULL,
+@PIS decimal(18,4) = NULL,
+@COFINS decimal(18,4) = NULL,
 @Quantidade_Minima_Adicionais decimal(18,4) = NULL,
-@UcDadosFiscais17 varchar(255) = NULL,
-@AliquotaPISValor decimal(18,4) = NULL,
+@TIPO_ITEM varchar(10) = NULL,
+@PIS_valor decimal(18,4) = NULL,
 @PIS_Tipo_Calculo varchar(255) = NULL,
-@UcDadosFiscais18 varchar(255) = NULL,
-@AliquotaCOFINSValor decimal(18,4) = NULL,
+@CST_PIS varchar(10) = NULL,
+@COFINS_VALOR decimal(18,4) = NULL,
 @COFINS_TIPO_CALCULO varchar(255) = NULL,
-@UcDadosFiscais19 varchar(255) = NULL,
-@UcDadosFiscais110 decimal(18,4) = NULL,
-@UcDadosFiscais111 varchar(255) = NULL,
-@PilotoFiscalEntrada varchar(255) = NULL,
-@CSOSN_Entrada bit = NULL,
-@AliquotaPISValorEntrada decimal(18,4) = NULL,
-@AliquotaPISPerEntrada decimal(18,4) = NULL,
+@CST_COFINS varchar(10) = NULL,
+@RedBaseICMS decimal(18,4) = NULL,
+@CFOP_Entrada varchar(50) = NULL,
+@CST_CSOSN_Venda varchar(100) = NULL,
+@IsCsosnEntrada bit = NULL,
+@PIS_Valor_Entrada decimal(18,4) = NULL,
+@PIS_Per_Entrada decimal(18,4) = NULL,
 @PIS_Tipo_Calculo_Entrada varchar(255) = NULL,
 @CST_PIS_Entrada varchar(255) = NULL,
-@AliquotaCOFINSValorEntrada decimal(18,4) = NULL,
-@AliquotaCOFINSPerEntrada decimal(18,4) = NULL,
+@COFINS_Valor_Entrada decimal(18,4) = NULL,
+@COFINS_Per_Entrada decimal(18,4) = NULL,
 @COFINS_Tipo_Calculo_Entrada varchar(255) = NULL,
 @CST_COFINS_Entrada varchar(255) = NULL,
-@PermitirIdentificacao bit = NULL,
+@PERMITE_NUMIDENTIFICACAO bit = NULL,
 @ExibirComoAdicional bit = NULL,
-@CodigoExportacao int = NULL,
+@CodigoExportacao varchar(100) = NULL,
 @UtilizaCodigoBarras bit = NULL,
 @ExibirComoHappyHour bit = NULL,
-@CodigoNaturezaReceita int = NULL,
-@CodServiceIss varchar(255) = NULL,
+@CodigoNaturezaReceita varchar(100) = NULL,
+@CodServicoAbrasf varchar(100) = NULL,
 @ExigibilidadeISS varchar(255) = NULL,
 @IndicadorIncentivoFiscal bit = NULL,
-@NaturezaServicoIss decimal(18,4) = NULL
+@NaturezaOperacaoISSQN decimal(18,4) = NULL
 AS
-UPDATE [Estoque] SET [Nome Produto] = @Nome_Produto, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Quantidade Mínima] = @Quantidade_Mínima, [Grupo] = @Grupo, [Subgrupo] = @Subgrupo, [Produto Composto] = @Produto_Composto, [Não exibir no cardápio] = @Não_exibir_no_cardápio, [Preço Venda] = @Preço_Venda, [Preço Compra] = @Preço_Compra, [Local Impressão] = @Local_Impressão, [Unidade Compra] = @Unidade_Compra, [Tecla Terminal] = @Tecla_Terminal, [Pesável] = @Pesável, [Processado] = @Processado, [Auditoria] = @Auditoria, [Cobrar Serviço] = @Cobrar_Serviço, [Cobrar Consumação] = @Cobrar_Consumação, [setor] = @setor, [Validade1] = @Validade1, [Validade2] = @Validade2, [Receita] = @Receita, [Quantidade Venda] = @Quantidade_Venda, [Descrição Produto] = @Descrição_Produto, [Margem Lucro] = @Margem_Lucro, [Texto Botão Touch] = @Texto_Botão_Touch, [Permitir Venda Fracionada] = @Permitir_Venda_Fracionada, [Imprimir Boqueta] = @Imprimir_Boqueta, [Imprimir Ticket 1 a 1] = @Imprimir_Ticket_1_a_1, [Desconto Automatico] = @Desconto_Automatico, [IPI] = @IPI, [Redução ICMS] = @Redução_ICMS, [Exige Observação] = @Exige_Observação, [Tributo Compra] = @Tributo_Compra, [Tempo Adicional Entrega] = @Tempo_Adicional_Entrega, [Estoque OnLine] = @Estoque_OnLine, [Medidor Fluxo Digitot] = @Medidor_Fluxo_Digitot, [Integracao Chopp Control] = @Integracao_Chopp_Control, [ProdutoHappyHour] = @ProdutoHappyHour, [Abate Produto Happy Hour] = @Abate_Produto_Happy_Hour, [Menor de Idade] = @Menor_de_Idade, [Texto Botao Pocket] = @Texto_Botao_Pocket, [Bloquear Preço] = @Bloquear_Preço, [Atualizacao Preço] = @Atualizacao_Preço, [Novo Preço] = @Novo_Preço, [Data Atualização não Exibir no Cardápio] = @Data_Atualização_não_Exibir_no_Cardápio, [Atualização não Exibir no Cardápio] = @Atualização_não_Exibir_no_Cardápio, [Periodicidade Inventario] = @Periodicidade_Inventario, [Ordem Mais Vendidos] = @Ordem_Mais_Vendidos, [Imprimir Monitor] = @Imprimir_Monitor, [Nao Vendavel] = @Nao_Vendavel, [Promo Habilitado] = @Promo_Habilitado, [Promo Data Inicio] = @Promo_Data_Inicio, [Promo Data Fim] = @Promo_Data_Fim, [Promo Hora Inicio] = @Promo_Hora_Inicio, [Promo Hora Fim] = @Promo_Hora_Fim, [Promo Domingo] = @Promo_Domingo, [Promo Segunda] = @Promo_Segunda, [Promo Terça] = @Promo_Terça, [Promo Quarta] = @Promo_Quarta, [Promo Quinta] = @Promo_Quinta, [Promo Sexta] = @Promo_Sexta, [Promo Sabado] = @Promo_Sabado, [Promo Preço] = @Promo_Preço, [Promo Percentual] = @Promo_Percentual, [Exibe Adicional] = @Exibe_Adicional, [Exibe Adicional em Cascata] = @Exibe_Adicional_em_Cascata, [Um Adicional] = @Um_Adicional, [Nao Vender Adicional] = @Nao_Vender_Adicional, [Quantidade Maxima Adicionais] = @Quantidade_Maxima_Adicionais, [Contabilizar_Ticket_medio] = @Contabilizar_Ticket_medio, [linha_wisr] = @linha_wisr, [Quantidade Minima Adicionais] = @Quantidade_Minima_Adicionais, [PIS_Tipo_Calculo] = @PIS_Tipo_Calculo, [COFINS_TIPO_CALCULO] = @COFINS_TIPO_CALCULO, [CSOSN_Entrada] = @CSOSN_Entrada, [PIS_Tipo_Calculo_Entrada] = @PIS_Tipo_Calculo_Entrada, [CST_PIS_Entrada] = @CST_PIS_Entrada, [COFINS_Tipo_Calculo_Entrada] = @COFINS_Tipo_Calculo_Entrada, [CST_COFINS_Entrada] = @CST_COFINS_Entrada, [ExibirComoAdicional] = @ExibirComoAdicional, [UtilizaCodigoBarras] = @UtilizaCodigoBarras, [ExibirComoHappyHour] = @ExibirComoHappyHour, [ExigibilidadeISS] = @ExigibilidadeISS, [IndicadorIncentivoFiscal] = @IndicadorIncentivoFiscal WHERE [CodigoProduto] = @CodigoProduto AND [Loja] = @Loja AND [Codigo Happy Hour] = @Codigo_Happy_Hour AND [CodigoExportacao] = @CodigoExportacao AND [CodigoNaturezaReceita] = @CodigoNaturezaReceita
+-- the product register's save, every value in the column its screen reads back
+-- unused: @ProdutoAtivoWEB (the screen always sends False; the products keep no web-active flag)
+UPDATE [Estoque] SET [Nome Produto] = @Nome_Produto, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Quantidade Estoque] = @Quantidade_Estoque, [Quantidade Mínima] = @Quantidade_Mínima, [Unidade] = @Unidade, [Grupo] = @Grupo, [Subgrupo] = @Subgrupo, [Produto Composto] = @Produto_Composto, [Não exibir no cardápio] = @Não_exibir_no_cardápio, [Preço Venda] = @Preço_Venda, [Preço Compra] = @Preço_Compra, [Fornecedor] = @Fornecedor, [Local Impressão] = @Local_Impressão, [Dividido por] = @Dividido_por, [Unidade Compra] = @Unidade_Compra, [Tecla Terminal] = @Tecla_Terminal, [Pesável] = @Pesável, [Processado] = @Processado, [Imposto] = @Imposto, [Código Referência] = @Código_Referência, [Auditoria] = @Auditoria, [Cobrar Serviço] = @Cobrar_Serviço, [Cobrar Consumação] = @Cobrar_Consumação, [Pontos] = @Pontos, [Tributo] = @Tributo, [setor] = @setor, [Validade1] = @Validade1, [Validade2] = @Validade2, [Receita] = @Receita, [Créditos] = @Créditos, [Quantidade Venda] = @Quantidade_Venda, [Descrição Produto] = @Descrição_Produto, [Margem Lucro] = @Margem_Lucro, [Texto Fiscal] = @Texto_Fiscal, [Texto Botão Touch] = @Texto_Botão_Touch, [Permitir Venda Fracionada] = @Permitir_Venda_Fracionada, [Imprimir Boqueta] = @Imprimir_Boqueta, [Imprimir Ticket 1 a 1] = @Imprimir_Ticket_1_a_1, [Complemento] = @Complemento, [Desconto Automatico] = @Desconto_Automatico, [Botao Touch Cor 1] = @Color1, [Botao Touch Cor 2] = @Color2, [Botao Touch Cor 3] = @Color3, [CFOP] = @CFOP, [CST] = @CST, [CSOSN_Entrada] = @IsCsosn, [IPI] = @IPI, [Redução ICMS] = @Redução_ICMS, [Exige Observação] = @Exige_Observação, [Tributo Compra] = @Tributo_Compra, [Tempo Adicional Entrega] = @Tempo_Adicional_Entrega, [Estoque OnLine] = @Estoque_OnLine, [Inventario no Fechamento] = @Inventario_no_Fechamento, [Integracao Digitot] = @Integracao_Digitot, [Medidor Fluxo Digitot] = @Medidor_Fluxo_Digitot, [Integracao Chopp Control] = @Integracao_Chopp_Control, [ProdutoHappyHour] = @ProdutoHappyHour, [Abate Produto Happy Hour] = @Abate_Produto_Happy_Hour, [Codigo Happy Hour] = @Codigo_Happy_Hour, [Menor de Idade] = @Menor_de_Idade, [Texto Botao Pocket] = @Texto_Botao_Pocket, [Pontos Para Troca] = @Pontos_Para_Troca, [Bloquear Preço] = @Bloquear_Preço, [Atualizacao Preço] = @Atualizacao_Preço, [Novo Preço] = @Novo_Preço, [IAT] = @IAT, [IPPT] = @IPPT, [Data Atualização não Exibir no Cardápio] = @Data_Atualização_não_Exibir_no_Cardápio, [Atualização não Exibir no Cardápio] = @Atualização_não_Exibir_no_Cardápio, [Periodicidade Inventario] = @Periodicidade_Inventario, [Ordem Touch] = @Ordem_Touch, [Mais Vendidos] = @Mais_Vendidos, [Ordem Mais Vendidos] = @Ordem_Mais_Vendidos, [Plano de Contas] = @Plano_de_Contas, [Plano de Contas2] = @Plano_de_Contas2, [Imprimir Monitor] = @Imprimir_Monitor, [Código Fornecedor] = @Código_Fornecedor, [Nao Vendavel] = @Nao_Vendavel, [Promo Habilitado] = @Promo_Habilitado, [Promo Data Inicio] = @Promo_Data_Inicio, [Promo Data Fim] = @Promo_Data_Fim, [Promo Hora Inicio] = @Promo_Hora_Inicio, [Promo Hora Fim] = @Promo_Hora_Fim, [Promo Domingo] = @Promo_Domingo, [Promo Segunda] = @Promo_Segunda, [Promo Terça] = @Promo_Terça, [Promo Quarta] = @Promo_Quarta, [Promo Quinta] = @Promo_Quinta, [Promo Sexta] = @Promo_Sexta, [Promo Sabado] = @Promo_Sabado, [Promo Preço] = @Promo_Preço, [Promo Percentual] = @Promo_Percentual, [Vender Apenas em Promo] = @Vender_Apenas_em_Promo, [Exibe Adicional] = @Exibe_Adicional, [Exibe Adicional em Cascata] = @Exibe_Adicional_em_Cascata, [Um Adicional] = @Um_Adicional, [Nao Vender Adicional] = @Nao_Vender_Adicional, [Quantidade Maxima Adicionais] = @Quantidade_Maxima_Adicionais, [COD_NCM] = @COD_NCM, [Contabilizar_Ticket_medio] = @Contabilizar_Ticket_medio, [linha_wisr] = @linha_wisr, [PIS] = @PIS, [COFINS] = @COFINS, [Quantidade Minima Adicionais] = @Quantidade_Minima_Adicionais, [TIPO_ITEM] = @TIPO_ITEM, [PIS_valor] = @PIS_valor, [PIS_Tipo_Calculo] = @PIS_Tipo_Calculo, [CST_PIS] = @CST_PIS, [COFINS_VALOR] = @COFINS_VALOR, [COFINS_TIPO_CALCULO] = @COFINS_TIPO_CALCULO, [CST_COFINS] = @CST_COFINS, [CST_CSOSN_Venda] = @CST_CSOSN_Venda, [CSOSN] = @IsCsosnEntrada, [PIS_Valor_Entrada] = @PIS_Valor_Entrada, [PIS_Per_Entrada] = @PIS_Per_Entrada, [PIS_Tipo_Calculo_Entrada] = @PIS_Tipo_Calculo_Entrada, [CST_PIS_Entrada] = @CST_PIS_Entrada, [COFINS_Valor_Entrada] = @COFINS_Valor_Entrada, [COFINS_Per_Entrada] = @COFINS_Per_Entrada, [COFINS_Tipo_Calculo_Entrada] = @COFINS_Tipo_Calculo_Entrada, [CST_COFINS_Entrada] = @CST_COFINS_Entrada, [PERMITE_NUMIDENTIFICACAO] = @PERMITE_NUMIDENTIFICACAO, [ExibirComoAdicional] = @ExibirComoAdicional, [CodigoExportacao] = @CodigoExportacao, [UtilizaCodigoBarras] = @UtilizaCodigoBarras, [ExibirComoHappyHour] = @ExibirComoHappyHour, [CodigoNaturezaReceita] = @CodigoNaturezaReceita, [CodServicoAbrasf] = @CodServicoAbrasf, [ExigibilidadeISS] = @ExigibilidadeISS, [IndicadorIncentivoFiscal] = @IndicadorIncentivoFiscal, [NaturezaOperacaoISSQN] = @NaturezaOperacaoISSQN, [PER_REDUCAO_BC_ICMS] = @RedBaseICMS, [CFOP_Venda] = @CFOP_Entrada
+WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Verifica_Auxiliar]
 @Terminal int = NULL,
-@Local_Produção varchar(255) = NULL
+@Local_Produção varchar(255) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque]
+-- the auxiliary stock the terminal's production point sells from (none: the main stock), by its whole-number code as the caller passes it on
+SELECT CAST([Código Estoque] AS int) AS [Código Estoque] FROM [Estoque Terminais] WHERE [Terminal] = @Terminal AND [Local Produção] = @Local_Produção AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Verifica_Auxiliar_Produto]
-@Produto varchar(255) = NULL,
-@Auxiliar varchar(255) = NULL
+@Produto float = NULL,
+@Auxiliar decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque]
+-- the product's quantity in the auxiliary stock (no row: the product is not held there)
+SELECT [Quantidade Estoque] FROM [Estoque Auxiliar] WHERE [Código Produto] = @Produto AND [Código Estoque] = @Auxiliar AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [EstoqueAcrescentaCompra]
-@Contador int = NULL,
-@CONTADOR2 varchar(255) = NULL,
+@CodigoProduto float = NULL,
+@Loja int = NULL,
 @Quantidade decimal(18,4) = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Contador IS NULL OR [Contador] = @Contador)
+-- a purchase's delivered quantity enters the store's stock (a negative one, from a removed order, leaves it)
+UPDATE [Estoque] SET [Quantidade Estoque] = ISNULL([Quantidade Estoque], 0) + @Quantidade WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [EstoqueAuxiliar_Cria]
 @Código_Produto float = NULL,
@@ -9994,28 +10580,36 @@ CREATE PROCEDURE [EstoqueAuxiliar_Cria]
 @Código_Estoque decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque Auxiliar] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto) AND (@Código_Estoque IS NULL OR [Código Estoque] = @Código_Estoque) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the product enters the auxiliary stock it is transferred to with the transferred quantity
+INSERT INTO [Estoque Auxiliar] ([Código Produto], [Nome Produto], [Quantidade Estoque], [Código Estoque], [Loja], [Data Atualização])
+SELECT @Código_Produto, (SELECT TOP 1 [Nome Produto] FROM [Estoque] WHERE [Código Produto] = @Código_Produto AND [Loja] = @Loja), @Quantidade_Transferência, @Código_Estoque, @Loja, GETDATE()
 GO
 CREATE PROCEDURE [EstoqueFornecedor_Delete]
 @CodigoProduto int = NULL,
 @Loja int = NULL,
-@gcFornecedores varchar(255) = NULL,
-@gcFornecedores2 varchar(255) = NULL
+@CodigoFornecedor int = NULL,
+@CodigoReferencia varchar(100) = NULL
 AS
-DELETE FROM [Estoque] WHERE [CodigoProduto] = @CodigoProduto AND [Loja] = @Loja
+-- one supplier reference of the product in the store
+DELETE FROM [EstoqueFornecedores] WHERE [CodigoProduto_FK] = @CodigoProduto AND [CodigoLoja_FK] = @Loja AND [CodigoFornecedor_FK] = @CodigoFornecedor AND [CodigoReferencia] = @CodigoReferencia
 GO
 CREATE PROCEDURE [EstoqueFornecedor_Insert]
 @CodigoProduto int = NULL,
 @Loja int = NULL,
-@Fornecedor varchar(255) = NULL,
+@Fornecedor int = NULL,
 @Código_Referência varchar(255) = NULL
 AS
-INSERT INTO [Estoque] ([CodigoProduto], [Loja], [Fornecedor], [Código Referência]) VALUES (@CodigoProduto, @Loja, @Fornecedor, @Código_Referência)
+-- the supplier's reference (its own code) for the product in the store
+INSERT INTO [EstoqueFornecedores] ([CodigoProduto_FK], [CodigoLoja_FK], [CodigoFornecedor_FK], [CodigoReferencia]) VALUES (@CodigoProduto, @Loja, @Fornecedor, @Código_Referência)
 GO
 CREATE PROCEDURE [EstoqueFornecedor_Select]
-@CodigoProduto int = NULL
+@CodigoProduto int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@CodigoProduto IS NULL OR [CodigoProduto] = @CodigoProduto)
+-- the product's supplier references in the store, as the product register's grid shows them
+SELECT EF.[CodigoFornecedor_FK] AS [Código do Fornecedor], F.[Nome Fornecedor] AS [Nome do Fornecedor], EF.[CodigoReferencia] AS [Código de Referência]
+FROM [EstoqueFornecedores] EF LEFT JOIN [Fornecedores] F ON F.[Código Fornecedor] = EF.[CodigoFornecedor_FK]
+WHERE EF.[CodigoProduto_FK] = @CodigoProduto AND EF.[CodigoLoja_FK] = @Loja
 GO
 CREATE PROCEDURE [EstoqueSelectProduto]
 @Codigo_Produto_1 int = NULL,
@@ -10049,8 +10643,9 @@ CREATE PROCEDURE [Fechamento_Caixa_Inserir]
 @Importado bit = NULL,
 @Finalizado bit = NULL
 AS
--- unused: @SaldoAbertura @SaldoFechamento @p12 @p13 (the closing row has no balance columns; the two are sent as 0)
-INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Nº Fechamento], [Valor Total], [Loja], [Data Movimento], [Importado], [Finalizado]) VALUES (@Caixa, @Abertura, @Operador_Abertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @Contador, @vlrTotal, @Loja, @Movimento, @Importado, @Finalizado)
+-- the register's closing row; @Contador is the closing's number
+INSERT INTO [Fechamento de Caixa] ([Nº Caixa], [Data/Hora Abertura], [Operador Abertura], [Saldo Abertura], [Troco], [Período Abertura], [Data/Hora Fechamento], [Operador Fechamento], [Saldo Fechamento], [Nº Fechamento], [Valor Total], [Acumulador Cortesia], [Acumulador Pendura], [Loja], [Data Movimento], [Importado], [Finalizado])
+VALUES (@Caixa, @Abertura, @Operador_Abertura, @SaldoAbertura, @Troco, @Período, @Fechamento, @Operador_Fechamento, @SaldoFechamento, @Contador, @vlrTotal, @AcumuladorCortesia, @AcumuladorPendura, @Loja, @Movimento, @Importado, @Finalizado)
 GO
 CREATE PROCEDURE [Fechamento_Caixa_Inserir_Abertura]
 @Fechamento datetime = NULL,
@@ -10135,20 +10730,26 @@ CREATE PROCEDURE [Fechamento_Conta_Mesa_Cartao]
 @Valor_Taxa_Entrega decimal(18,4) = NULL,
 @Valor_Desconto_Fidelidade decimal(18,4) = NULL
 AS
-INSERT INTO [Contas Fechadas] ([Nº Cupom], [Mesa], [Operador], [Período], [Nº Pessoas], [Valor Desconto], [Sem Serviço], [Numero Sequencia], [Operador Desconto], [Motivo Desconto], [Código Cliente], [Loja Cliente], [Nº Cupom Central], [Validador Desconto], [ValorDescontoCombo], [Taxa Entrega], [ValorDescontoFidelidade], [Data/Hora Fechamento]) VALUES (@Nº_Cupom_1, @Mesa_2, @Operador_3, @Período_4, @Nº_Pessoas_6, @Valor_Desconto_7, @Sem_Serviço_8, @Numero_Sequencia_9, @Operador_Desconto_10, @Motivo_Desconto_11, @Cliente_Desconto_12, @Loja_Cliente_13, @Nº_Cupom_Central_14, @Validador_Desconto_15, @Valor_Desconto_Combo, @Valor_Taxa_Entrega, @Valor_Desconto_Fidelidade, GETDATE())
+-- the table's (or card's) closed bill; @Imprimir: the bill is printed
+INSERT INTO [Contas Fechadas] ([Nº Cupom], [Mesa], [Operador], [Período], [Nº Pessoas], [Valor Desconto], [Sem Serviço], [Numero Sequencia], [Operador Desconto], [Motivo Desconto], [Código Cliente], [Loja Cliente], [Nº Cupom Central], [Validador Desconto], [ValorDescontoCombo], [Taxa Entrega], [ValorDescontoFidelidade], [Imprimir], [Data/Hora Fechamento]) VALUES (@Nº_Cupom_1, @Mesa_2, @Operador_3, @Período_4, @Nº_Pessoas_6, @Valor_Desconto_7, @Sem_Serviço_8, @Numero_Sequencia_9, @Operador_Desconto_10, @Motivo_Desconto_11, @Cliente_Desconto_12, @Loja_Cliente_13, @Nº_Cupom_Central_14, @Validador_Desconto_15, @Valor_Desconto_Combo, @Valor_Taxa_Entrega, @Valor_Desconto_Fidelidade, @Imprimir, GETDATE())
 GO
 CREATE PROCEDURE [Fechamento_Conta_Mudar_Operador]
 @Mesa int = NULL,
-@Operador_Fechamento varchar(255) = NULL
+@Operador_Fechamento int = NULL
 AS
-SELECT * FROM [Fechamento de Caixa] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa)
+-- the bill is closed to the waiter who closes it: the table's items become that waiter's
+UPDATE [Movimentação] SET [Garçom] = @Operador_Fechamento WHERE [MESA] = @Mesa
 GO
 CREATE PROCEDURE [Fechamento_Conta_Seleciona_Atendentes]
 @Mesa int = NULL,
 @Config_Conta_Exibir_Todos_Atendentes_NaConta bit = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Fechamento de Caixa] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the waiters the bill names: all who launched the table's items, or only the first of them
+IF @Config_Conta_Exibir_Todos_Atendentes_NaConta = 1
+SELECT DISTINCT F.[Nome Funcionário] FROM [Movimentação] M INNER JOIN [Funcionários] F ON F.[Código Funcionário] = M.[Garçom] AND F.[Loja] = @Loja WHERE M.[MESA] = @Mesa
+ELSE
+SELECT TOP 1 F.[Nome Funcionário] FROM [Movimentação] M INNER JOIN [Funcionários] F ON F.[Código Funcionário] = M.[Garçom] AND F.[Loja] = @Loja WHERE M.[MESA] = @Mesa ORDER BY M.[Contador Unico]
 GO
 CREATE PROCEDURE [Fechamento_Conta_Seleciona_Infos]
 @Mesa int = NULL
@@ -10168,32 +10769,29 @@ GO
 CREATE PROCEDURE [Fechamento_Inserir_Conciliacao]
 @Data_Hora_Abertura datetime = NULL,
 @Nº_Caixa int = NULL,
-@Operador varchar(255) = NULL,
-@codigoPedidoVenda varchar(255) = NULL,
-@Tipo_Pagamento bit = NULL,
+@Operador_Abertura varchar(255) = NULL,
+@Tipo_Pagamento varchar(255) = NULL,
 @Valor_Apurado decimal(18,4) = NULL,
 @Loja int = NULL,
 @ValorBD decimal(18,4) = NULL,
-@ContaDeposito decimal(18,4) = NULL,
-@p10 varchar(255) = NULL,
-@DateInterval datetime = NULL,
+@ContaDeposito int = NULL,
+@DataVencimento datetime = NULL,
 @Cartao bit = NULL,
 @Ticket bit = NULL,
-@DataAbertura datetime = NULL,
-@p15 bit = NULL,
-@p16 bit = NULL,
 @OpFechamento varchar(255) = NULL,
 @Data_Hora_Fechamento datetime = NULL,
 @Período varchar(255) = NULL,
 @Conciliado bit = NULL,
 @Local bit = NULL,
-@Fechamento decimal(18,4) = NULL,
-@Operador2 varchar(255) = NULL,
+@Fechamento int = NULL,
+@Operador varchar(255) = NULL,
 @Credor varchar(255) = NULL,
 @Agencia varchar(255) = NULL,
 @cancelamentoPedidoVenda bit = NULL
 AS
-INSERT INTO [Fechamento de Caixa] ([Data/Hora Abertura], [Nº Caixa], [Operador], [Tipo Pagamento], [Valor Apurado], [Loja], [Data/Hora Fechamento], [Período], [Credor]) VALUES (@Data_Hora_Abertura, @Nº_Caixa, @Operador, @Tipo_Pagamento, @Valor_Apurado, @Loja, @Data_Hora_Fechamento, @Período, @Credor)
+-- one payment type of the register's closing to reconcile: the amount counted and the one the sales add up to, its deposit account and due date
+INSERT INTO [Conciliação de Caixa] ([Data/Hora Abertura], [Nº Caixa], [Operador Abertura], [Tipo Pagamento], [Valor Apurado], [Valor Apurado Original], [Loja], [Valor Banco Dados], [Código Conta], [Data Vencimento], [Cartão], [Ticket], [Operador Fechamento], [Data/Hora Fechamento], [Período], [Conciliado], [Local], [Nº Fechamento], [Operador], [Credor], [Agência], [Cancelamento Pedido Venda])
+VALUES (@Data_Hora_Abertura, @Nº_Caixa, @Operador_Abertura, @Tipo_Pagamento, @Valor_Apurado, @Valor_Apurado, @Loja, @ValorBD, @ContaDeposito, @DataVencimento, @Cartao, @Ticket, @OpFechamento, @Data_Hora_Fechamento, @Período, @Conciliado, @Local, @Fechamento, @Operador, @Credor, @Agencia, @cancelamentoPedidoVenda)
 GO
 CREATE PROCEDURE [Fechamento_Seleciona_NºAtual]
 @Caixa int = NULL
@@ -10202,21 +10800,23 @@ AS
 SELECT ISNULL(MAX([Nº Fechamento]), 0) AS [Nº Fechamento Atual] FROM [Abertura Caixa] WHERE [Nº Caixa] = @Caixa
 GO
 CREATE PROCEDURE [Fechamentos_Recebidos_Select]
-@Arquivo decimal(18,4) = NULL,
-@Arquivo2 decimal(18,4) = NULL,
-@Arquivo3 decimal(18,4) = NULL,
-@Arquivo4 decimal(18,4) = NULL,
-@Tabela varchar(255) = NULL,
-@Arquivo5 varchar(255) = NULL
+@Fechamento int = NULL,
+@Loja int = NULL,
+@Periodo varchar(100) = NULL,
+@Caixa int = NULL,
+@Tabela varchar(100) = NULL,
+@DataCaixa datetime = NULL
 AS
-SELECT * FROM [Fechamentos Recebidos]
+-- the received closing named by a closing file (LJ<store>CX<register>DT<day>No<closing>Per<period>), for the table it fills
+SELECT [Nº Fechamento] FROM [Fechamentos Recebidos] WHERE [Nº Fechamento] = @Fechamento AND [Loja] = @Loja AND [Período] = @Periodo AND [Nº Caixa] = @Caixa AND [Tabela] = @Tabela AND [Data Caixa] = @DataCaixa
 GO
 CREATE PROCEDURE [Fidelidade_Update_Cliente_Produto]
-@Mesa decimal(18,4) = NULL,
-@Cliente varchar(255) = NULL,
-@Loja_Cliente decimal(18,4) = NULL
+@Mesa int = NULL,
+@Cliente int = NULL,
+@Loja_Cliente int = NULL
 AS
-UPDATE [Produto] SET [Cliente] = @Cliente WHERE [Loja Cliente] = @Loja_Cliente
+-- the table's items are credited to the loyalty customer paying it
+UPDATE [Movimentação] SET [Código Cliente] = @Cliente, [Loja Cliente] = @Loja_Cliente WHERE [MESA] = @Mesa
 GO
 CREATE PROCEDURE [FluxoCaixa_Delete]
 AS
@@ -10224,12 +10824,34 @@ DELETE FROM [Fluxo de Caixa]
 GO
 CREATE PROCEDURE [Folha_Inventario_filtra_relatorio]
 @DataInicio datetime = NULL,
-@DataFim varchar(255) = NULL,
+@DataFim datetime = NULL,
 @loja int = NULL,
 @PrecoMedio bit = NULL,
 @Detalhe_Data bit = NULL
 AS
-SELECT * FROM [Folha_Inventario] WHERE (@loja IS NULL OR [loja] = @loja) AND [data] BETWEEN @DataInicio AND @DataFim
+-- the store's inventory sheet from @DataInicio to @DataFim: per product (or per product and day, @Detalhe_Data 1) the opening balance,
+-- the movements, the count, the expected final stock, the count's adjustment and their cost at the average (@PrecoMedio 1) or last price
+SELECT T.[data], T.[data_final], T.[Código Loja], L.[NOME LOJA] AS [Nome Loja], L.[Cidade], L.[Estado], T.[Código Produto], E.[Nome Produto], E.[Grupo], E.[Subgrupo], E.[Unidade], E.[Fornecedor],
+T.[saldo_inicial], T.[entrada], T.[venda], T.[saida_almoxarifado], T.[desperdicio], T.[saida_transferencia_loja], T.[entrada_transferencia_loja], T.[inventario],
+T.[saldo_inicial] + T.[entrada] + T.[entrada_transferencia_loja] - T.[venda] - T.[saida_almoxarifado] - T.[desperdicio] - T.[saida_transferencia_loja] AS [estoque_final],
+CASE WHEN T.[inventariado] = 1 THEN T.[inventario] - (T.[saldo_inicial] + T.[entrada] + T.[entrada_transferencia_loja] - T.[venda] - T.[saida_almoxarifado] - T.[desperdicio] - T.[saida_transferencia_loja]) ELSE 0 END AS [ajuste],
+(T.[saldo_inicial] + T.[entrada] + T.[entrada_transferencia_loja] - T.[venda] - T.[saida_almoxarifado] - T.[desperdicio] - T.[saida_transferencia_loja]) * CASE WHEN @PrecoMedio = 1 THEN T.[preco_medio] ELSE T.[preco] END AS [custo],
+CASE WHEN T.[inventariado] = 1 THEN T.[inventario] - (T.[saldo_inicial] + T.[entrada] + T.[entrada_transferencia_loja] - T.[venda] - T.[saida_almoxarifado] - T.[desperdicio] - T.[saida_transferencia_loja]) ELSE 0 END * CASE WHEN @PrecoMedio = 1 THEN T.[preco_medio] ELSE T.[preco] END AS [custo_desvio],
+CAST(0 AS bit) AS [Marcar]
+FROM (
+SELECT MIN(F.[data]) AS [data], MAX(F.[data]) AS [data_final], F.[loja] AS [Código Loja], F.[Código Produto],
+SUM(CASE WHEN @Detalhe_Data = 1 OR F.[data] = (SELECT MIN(X.[data]) FROM [Folha_Inventario] X WHERE X.[Código Produto] = F.[Código Produto] AND X.[loja] = F.[loja] AND X.[data] BETWEEN @DataInicio AND @DataFim) THEN ISNULL(F.[saldo_inicial], 0) ELSE 0 END) AS [saldo_inicial],
+SUM(ISNULL(F.[entrada], 0)) AS [entrada], SUM(ISNULL(F.[venda], 0)) AS [venda], SUM(ISNULL(F.[saida_almoxarifado], 0)) AS [saida_almoxarifado], SUM(ISNULL(F.[desperdicio], 0)) AS [desperdicio],
+SUM(ISNULL(F.[saida_transferencia_loja], 0)) AS [saida_transferencia_loja], SUM(ISNULL(F.[entrada_transferencia_loja], 0)) AS [entrada_transferencia_loja],
+SUM(ISNULL(F.[inventario], 0)) AS [inventario], MAX(CASE WHEN F.[inventariado] = 1 THEN 1 ELSE 0 END) AS [inventariado],
+MAX(ISNULL(F.[preco], 0)) AS [preco], AVG(ISNULL(F.[preco_medio], 0)) AS [preco_medio]
+FROM [Folha_Inventario] F
+WHERE F.[loja] = @loja AND F.[data] BETWEEN @DataInicio AND @DataFim
+GROUP BY F.[loja], F.[Código Produto], CASE WHEN @Detalhe_Data = 1 THEN F.[data] END
+) T
+LEFT JOIN [Lojas] L ON L.[Código Loja] = T.[Código Loja]
+LEFT JOIN [Estoque] E ON E.[Código Produto] = T.[Código Produto] AND E.[Loja] = T.[Código Loja]
+ORDER BY E.[Nome Produto], T.[data]
 GO
 CREATE PROCEDURE [Folha_Inventario_Insert_Registro]
 @data datetime = NULL,
@@ -10247,7 +10869,9 @@ CREATE PROCEDURE [Folha_Inventario_Insert_Registro]
 @Inventario decimal(18,4) = NULL,
 @inventariado bit = NULL
 AS
-INSERT INTO [Folha_Inventario] ([data], [Código Produto], [loja], [inventariado]) VALUES (@data, @Código_Produto, @loja, @inventariado)
+-- the product's inventory sheet line of the day in the store: opening balance, prices and the day's movements
+INSERT INTO [Folha_Inventario] ([data], [Código Produto], [codigo_produto], [loja], [preco], [preco_medio], [saldo_inicial], [venda], [entrada], [saida_almoxarifado], [desperdicio], [saida_transferencia_loja], [entrada_transferencia_loja], [inventario], [inventariado], [data_atualizacao])
+VALUES (@data, @Código_Produto, @Código_Produto, @loja, @preco, @preco_medio, @SaldoInicial, @venda, @entrada, @saida_almoxarifado, @Desperdicio, @saida_transf_loja, @entrada_transf_loja, @Inventario, @inventariado, GETDATE())
 GO
 CREATE PROCEDURE [Folha_Inventario_Insert_Registro_GERAL]
 @data datetime = NULL,
@@ -10276,9 +10900,11 @@ CREATE PROCEDURE [Folha_Inventario_update_desperdicio]
 @Código_Produto float = NULL,
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
-@vbNewLine datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the wasted quantity adds to the product's inventory sheet line of the day
+UPDATE [Folha_Inventario] SET [desperdicio] = ISNULL([desperdicio], 0) + @Qtde, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_update_entrada]
 @data datetime = NULL,
@@ -10286,54 +10912,66 @@ CREATE PROCEDURE [Folha_Inventario_update_entrada]
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
 @Custo_UN decimal(18,4) = NULL,
-@vbNewLine datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the purchased quantity, at its unit cost adds to the product's inventory sheet line of the day
+UPDATE [Folha_Inventario] SET [entrada] = ISNULL([entrada], 0) + @Qtde, [preco] = @Custo_UN, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_update_entrada_transferencia_loja]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
-@vbNewLine datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the quantity transferred in from another store adds to the product's inventory sheet line of the day
+UPDATE [Folha_Inventario] SET [entrada_transferencia_loja] = ISNULL([entrada_transferencia_loja], 0) + @Qtde, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_update_inventario]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
-@vbNewLine datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the counted quantity of the product on the day: the line is inventoried
+UPDATE [Folha_Inventario] SET [inventario] = @Qtde, [inventariado] = 1, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_update_saida_almoxarifado]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
-@vbNewLine datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the quantity issued by the warehouse adds to the product's inventory sheet line of the day
+UPDATE [Folha_Inventario] SET [saida_almoxarifado] = ISNULL([saida_almoxarifado], 0) + @Qtde, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_update_saida_transferencia_loja]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
-@vbNewLine datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the quantity transferred out to another store adds to the product's inventory sheet line of the day
+UPDATE [Folha_Inventario] SET [saida_transferencia_loja] = ISNULL([saida_transferencia_loja], 0) + @Qtde, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_update_venda]
 @data datetime = NULL,
 @Código_Produto float = NULL,
 @loja int = NULL,
 @Qtde decimal(18,4) = NULL,
-@vbCrLf datetime = NULL
+@DataAtualizacao datetime = NULL
 AS
-UPDATE [Folha_Inventario] SET [data] = @data WHERE [Código Produto] = @Código_Produto AND [loja] = @loja
+-- the sold quantity adds to the product's inventory sheet line of the day
+UPDATE [Folha_Inventario] SET [venda] = ISNULL([venda], 0) + @Qtde, [data_atualizacao] = @DataAtualizacao
+WHERE [data] = @data AND [Código Produto] = @Código_Produto AND [loja] = @loja
 GO
 CREATE PROCEDURE [Formas_Pagamento_Carrega_Grade]
 @Loja int = NULL
@@ -10680,15 +11318,17 @@ CREATE PROCEDURE [Funcionarios_Update_Registro_01_26]
 @Código_Funcionário int = NULL,
 @Loja int = NULL,
 @Perfil bit = NULL,
-@Perfil2 decimal(18,4) = NULL,
+@Membro_de_Perfil int = NULL,
 @Repique varchar(255) = NULL,
-@Cidade2 decimal(18,4) = NULL,
-@Estado2 decimal(18,4) = NULL,
+@IBGE_Cidade varchar(100) = NULL,
+@IBGE_Estado decimal(18,4) = NULL,
 @Numero int = NULL,
 @Complemento varchar(255) = NULL,
 @Agente bit = NULL
 AS
-UPDATE [Funcionários] SET [Nome Funcionário] = @Nome_Funcionário, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [Telefone] = @Telefone, [Carteira Profissional] = @Carteira_Profissional, [CPF] = @CPF, [Setor] = @Setor, [Cargo] = @Cargo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Data Admissão] = @Data_Admissão, [Data Demissão] = @Data_Demissão, [Habilitado] = @Habilitado, [Observação] = @Observação, [Comissão] = @Comissão, [Tablita] = @Tablita, [Mão Touch Screen] = @Mão_Touch_Screen, [DDD] = @DDD, [Perfil] = @Perfil, [Repique] = @Repique, [Complemento] = @Complemento, [Agente] = @Agente WHERE [Código Funcionário] = @Código_Funcionário AND [Loja] = @Loja AND [Numero] = @Numero
+-- the employee register's save; the city and state also by their IBGE codes
+UPDATE [Funcionários] SET [Nome Funcionário] = @Nome_Funcionário, [Data Atualização] = @Data_Atualização, [Operador] = @Operador, [Endereço] = @Endereço, [Bairro] = @Bairro, [Cidade] = @Cidade, [Estado] = @Estado, [CEP] = @CEP, [Telefone] = @Telefone, [Carteira Profissional] = @Carteira_Profissional, [CPF] = @CPF, [Setor] = @Setor, [Cargo] = @Cargo, [RG] = @RG, [Data Nascimento] = @Data_Nascimento, [Data Admissão] = @Data_Admissão, [Data Demissão] = @Data_Demissão, [Habilitado] = @Habilitado, [Observação] = @Observação, [Comissão] = @Comissão, [Tablita] = @Tablita, [Mão Touch Screen] = @Mão_Touch_Screen, [DDD] = @DDD, [Perfil] = @Perfil, [Membro de Perfil] = @Membro_de_Perfil, [IBGE Cidade] = @IBGE_Cidade, [IBGE Estado] = @IBGE_Estado, [Numero] = @Numero, [Repique] = @Repique, [Complemento] = @Complemento, [Agente] = @Agente
+WHERE [Código Funcionário] = @Código_Funcionário AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Funcionarios_Verifica_Codigo_Existente]
 @CodigoFuncionario int = NULL,
@@ -10830,59 +11470,90 @@ INSERT INTO [G-ECF Pagamentos] ([Nsu], [Dinheiro], [Cheque], [Cartao], [Ticket],
 VALUES (@Nsu, @vlrDinheiro, @vlrCheque, @vlrCartao, @vlrTicket, @vlrContraVale, @vlrAssinada, @vlrCortesia, @vlrAcrescimoDesconto, @Acrescimo, @CPF, @Tela, @Mesa, @TextoPromocional, @Cliente, @Endereco, @vlrContraValeRetorno, @TextoGerencial, CAST(NULLIF(@NumeroInicio, '') AS int), CAST(NULLIF(@NumeroFim, '') AS int), @PorSerial, @vlrConsumacao, @vlrTaxaEntrega, @ValorTotalConta, @Cidade, @nomeSetorVenda, @TaxaServico, @GuidVenda, @AcrescimoFracionado, @UsarPontosFidelidade, @ValorSubTotalConta)
 GO
 CREATE PROCEDURE [Gera_Cartoes_Encerra_Pedido]
+@Terminal int = NULL
 AS
-SELECT * FROM [pedido]
+-- the order of the entrance tickets the terminal sold on the cards it generated is ended (as MovimentaçãoEncerraPedido ends a table's)
+UPDATE [Movimentação] SET [Encerrado] = 1
+WHERE [Terminal] = @Terminal AND ISNULL([Encerrado], 0) = 0 AND [MESA] IN (SELECT [Cartão] FROM [Cartoes Gerados])
 GO
 CREATE PROCEDURE [getCombos]
-@p1 varchar(255) = NULL
+@NumeroLoja int = NULL
 AS
-SELECT * FROM [Combo]
+-- the store's combos with their discount, how many items they take and from how many subgroups
+SELECT C.[codigo] AS [CodigoCombo], MAX(C.[Descricao]) AS [DescricaoCombo], MAX(C.[ValorDesconto]) AS [ValorDesconto],
+  (SELECT ISNULL(SUM(S.[QuantidadeItens]), 0) FROM [ComboSubgrupo] S WHERE S.[CODIGOCOMBO] = C.[codigo] AND S.[CODIGOLOJA] = @NumeroLoja) AS [TotalItens],
+  (SELECT COUNT(*) FROM [ComboSubgrupo] S WHERE S.[CODIGOCOMBO] = C.[codigo] AND S.[CODIGOLOJA] = @NumeroLoja) AS [TotalSubgrupos]
+FROM [Combo] C
+WHERE C.[CodigoLoja] = @NumeroLoja
+GROUP BY C.[codigo]
 GO
 CREATE PROCEDURE [getCombosEstoque]
-@p1 varchar(255) = NULL
+@NumeroLoja int = NULL
 AS
-SELECT * FROM [Combo]
+-- the products each combo's subgroups take, with the subgroup's and the combo's names
+SELECT E.[CODIGOCOMBO] AS [CodigoCombo], E.[CodigoSubGrupo] AS [CodigoSubgrupo], E.[CodigoEstoque],
+  P.[Subgrupo] AS [DescricaoSubGrupo],
+  (SELECT TOP 1 C.[Descricao] FROM [Combo] C WHERE C.[codigo] = E.[CODIGOCOMBO] AND C.[CodigoLoja] = @NumeroLoja) AS [DescricaoCombo]
+FROM [ComboEstoque] E
+LEFT JOIN [Estoque] P ON P.[Código Produto] = E.[CodigoEstoque] AND P.[Loja] = @NumeroLoja
+WHERE E.[CODIGOLOJA] = @NumeroLoja
 GO
 CREATE PROCEDURE [GetCombosItensPorCombo]
-@p1 varchar(255) = NULL
+@NumeroLoja int = NULL
 AS
-SELECT * FROM [Combo]
+-- the store's combos, each with the number of items it takes in all its subgroups
+SELECT [CODIGOCOMBO] AS [CodigoCombo], SUM(ISNULL([QuantidadeItens], 0)) AS [QtdeItens] FROM [ComboSubgrupo] WHERE [CODIGOLOJA] = @NumeroLoja GROUP BY [CODIGOCOMBO]
 GO
 CREATE PROCEDURE [getCombosSubgrupo]
-@p1 varchar(255) = NULL
+@NumeroLoja int = NULL
 AS
-SELECT * FROM [Combo]
+-- how many items each combo takes from each of its subgroups
+SELECT [CODIGOCOMBO] AS [CodigoCombo], [CodigoSubGrupo] AS [CodigoSubgrupo], [QuantidadeItens]
+FROM [ComboSubgrupo]
+WHERE [CODIGOLOJA] = @NumeroLoja
 GO
 CREATE PROCEDURE [GetProdutosAdicionais]
-@p1 decimal(18,4) = NULL,
-@Contador decimal(18,4) = NULL,
-@IsAdcional bit = NULL
+@Mesa int = NULL,
+@Contador int = NULL,
+@IsAdcional bit = NULL,
+@IsFracionado bit = NULL
 AS
-SELECT * FROM [Produto]
+-- the table's item line @Contador being cancelled, with its add-ons (@IsAdcional 1) and the other parts of its fraction (@IsFracionado 1)
+SELECT M.* FROM [Movimentação] M
+WHERE M.[MESA] = @Mesa
+AND (M.[Contador Inteiros] = @Contador
+OR (@IsFracionado = 1 AND M.[id_fracao] IS NOT NULL AND M.[id_fracao] = (SELECT MAX(F.[id_fracao]) FROM [Movimentação] F WHERE F.[MESA] = @Mesa AND F.[Contador Inteiros] = @Contador)))
+AND (@IsAdcional = 1 OR ISNULL(M.[Adicional], 0) = 0)
+ORDER BY M.[Contador Inteiros], M.[Contador Unico]
 GO
 CREATE PROCEDURE [GetProdutosHappyHour]
-@p1 decimal(18,4) = NULL
+@Mesa int = NULL,
+@Contador int = NULL
 AS
-SELECT * FROM [Produto]
+-- the table's happy-hour item line @Contador being cancelled (the item and the one it gives)
+SELECT * FROM [Movimentação] WHERE [MESA] = @Mesa AND [Contador Inteiros] = @Contador ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [GetRecebimentoDebitoAutomatico]
-@p1 varchar(255) = NULL,
-@p2 varchar(255) = NULL
+@NumeroDocumento int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Recebimentos]
+-- the receipt an automatic debit's return file pays, by its document number
+SELECT * FROM [Recebimentos] WHERE [NumeroDocumentoDebitoAutomatico] = @NumeroDocumento AND [Loja] = @Loja AND ISNULL([DebitoAutomaticoCancelado], 0) = 0
 GO
 CREATE PROCEDURE [Giro_Mesas_Inserir]
 @Código_Loja int = NULL,
 @Data_Caixa datetime = NULL,
-@Periodo decimal(18,4) = NULL,
-@Caixa decimal(18,4) = NULL,
+@Periodo varchar(100) = NULL,
+@Caixa int = NULL,
 @Mesa int = NULL,
-@Cupom decimal(18,4) = NULL,
-@Faturamento varchar(255) = NULL,
+@Cupom int = NULL,
+@Faturamento decimal(18,4) = NULL,
 @Gravar_em_Moviment bit = NULL,
-@guidVendaGravar varchar(255) = NULL
+@guidVendaGravar varchar(50) = NULL
 AS
-INSERT INTO [Giro de Mesas] ([Código Loja], [Data Caixa], [Mesa], [Faturamento]) VALUES (@Código_Loja, @Data_Caixa, @Mesa, @Faturamento)
+-- one turn of the table: the bill that closed it and what it billed
+INSERT INTO [Giro de Mesas] ([Código Loja], [Data Caixa], [Período], [Nº Caixa], [Mesa], [Nº Cupom], [Faturamento], [Gravar em moviment], [GuidVenda])
+VALUES (@Código_Loja, @Data_Caixa, @Periodo, @Caixa, @Mesa, @Cupom, @Faturamento, @Gravar_em_Moviment, @guidVendaGravar)
 GO
 CREATE PROCEDURE [Grupo_Subgrupo_Carrega_Grade]
 @Loja int = NULL
@@ -10980,7 +11651,7 @@ AS
 SELECT [Código Produto], [Nome Produto], [Observação], [Quantidade], ISNULL([Quantidade Produzida], 0), [Contador Unico] FROM [Monitor] WHERE [Local Impressão] = @nome AND ISNULL([Apagado], 0) = 0 AND ISNULL([ItemCancelado], 0) = 0 ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [Imprime_Monitor_Select_Produtos]
-@m_Esa decimal(18,4) = NULL,
+@Mesa int = NULL,
 @terminal int = NULL,
 @View_Setor_BAR varchar(255) = NULL,
 @View_Setor_COPA varchar(255) = NULL,
@@ -10989,7 +11660,7 @@ CREATE PROCEDURE [Imprime_Monitor_Select_Produtos]
 @View_Setor_COZINHA varchar(255) = NULL,
 @View_Setor_NENHUM varchar(255) = NULL,
 @loja int = NULL,
-@p10 bit = NULL,
+@ModoServico bit = NULL,
 @View_Setor_COPA_4 varchar(255) = NULL,
 @View_Setor_COPA_5 varchar(255) = NULL,
 @View_Setor_COPA_6 varchar(255) = NULL,
@@ -11000,7 +11671,18 @@ CREATE PROCEDURE [Imprime_Monitor_Select_Produtos]
 @Imp_Obs bit = NULL,
 @Imp_Agrup bit = NULL
 AS
-SELECT * FROM [Imprime Monitor] WHERE (@loja IS NULL OR [loja] = @loja)
+-- the items the terminal launched on the table for the sectors the kitchen monitor shows (each @View_Setor_ is a sector's print place, or empty),
+-- not yet on the monitor; with their notes (@Imp_Obs 1) and one line per product and note (@Imp_Agrup 1)
+-- unused: @ModoServico (always sent False)
+SELECT M.[Código Produto], M.[Nome Produto], SUM(ISNULL(M.[Quantidade], 0)) AS [Quantidade],
+CASE WHEN @Imp_Obs = 1 THEN ISNULL(M.[Observação], '') ELSE '' END AS [Observação], M.[Local Impressão], MAX(CASE WHEN M.[1/3] = 1 THEN 1 ELSE 0 END) AS [1/3],
+MIN(M.[Contador Inteiros]) AS [Contador Inteiros], MAX(M.[guidVenda]) AS [GuidVenda]
+FROM [Movimentação] M
+WHERE M.[MESA] = @Mesa AND M.[Terminal] = @terminal AND (M.[loja] = @loja OR M.[loja] IS NULL)
+AND M.[Local Impressão] IN (@View_Setor_BAR, @View_Setor_COPA, @View_Setor_COPA_2, @View_Setor_COPA_3, @View_Setor_COPA_4, @View_Setor_COPA_5, @View_Setor_COPA_6, @View_Setor_COPA_7, @View_Setor_COPA_8, @View_Setor_COPA_9, @View_Setor_COPA_10, @View_Setor_COZINHA, @View_Setor_NENHUM)
+AND NOT EXISTS (SELECT 1 FROM [Monitor] X WHERE X.[mesa] = M.[MESA] AND X.[contador inteiros] = M.[Contador Inteiros])
+GROUP BY M.[Código Produto], M.[Nome Produto], CASE WHEN @Imp_Obs = 1 THEN ISNULL(M.[Observação], '') ELSE '' END, M.[Local Impressão], CASE WHEN @Imp_Agrup = 1 THEN 0 ELSE M.[Contador Inteiros] END
+ORDER BY MIN(M.[Contador Inteiros])
 GO
 CREATE PROCEDURE [Imprime_Monitor_Update]
 @codigo float = NULL,
@@ -11009,6 +11691,7 @@ CREATE PROCEDURE [Imprime_Monitor_Update]
 @deleta bit = NULL,
 @contador int = NULL
 AS
+-- unused: @Nome_Produto @Observação (the item is found by its code and unique counter; they name the same row)
 -- one more unit of the item made; @deleta finishes it (all units made), numbered in the order items finish
 UPDATE [Monitor] SET [Quantidade Produzida] = ISNULL([Quantidade Produzida], 0) + 1, [Apagado] = @deleta, [Contador Finalização] = CASE WHEN @deleta = 1 THEN (SELECT ISNULL(MAX([Contador Finalização]), 0) + 1 FROM [Monitor]) ELSE [Contador Finalização] END WHERE [Código Produto] = @codigo AND [Contador Unico] = @contador
 GO
@@ -11087,7 +11770,7 @@ CREATE PROCEDURE [Inventario_Insert]
 @DiferencaQTDE decimal(18,4) = NULL,
 @Valor decimal(18,4) = NULL,
 @Operador varchar(255) = NULL,
-@Cotacao datetime = NULL,
+@Data datetime = NULL,
 @Operacao varchar(255) = NULL,
 @Loja int = NULL,
 @Código_Inventario int = NULL,
@@ -11095,10 +11778,12 @@ CREATE PROCEDURE [Inventario_Insert]
 @Estoque decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @Fator decimal(18,4) = NULL,
-@Operacao2 datetime = NULL,
+@DataOperacao datetime = NULL,
 @Unidade varchar(255) = NULL
 AS
-INSERT INTO [Inventario] ([Código], [Código Produto], [Produto], [Quantidade Contada], [Quantidade Atual], [Diferença], [Valor], [Operador], [Data], [Loja], [Código Inventario], [Motivo], [Estoque], [Preço Compra], [Unidade]) VALUES (@Código, @Código, @Produto, @ContadaQTDE, @AtualQTDE, @DiferencaQTDE, @Valor, @Operador, @Cotacao, @Loja, @Código_Inventario, @Motivo, @Estoque, @Preço, @Unidade)
+-- one product's line of the applied inventory @Código_Inventario: counted, previous and difference quantities; @Estoque is the auxiliary stock counted (0: the main one)
+INSERT INTO [Inventario] ([Código], [Código Produto], [Produto], [Quantidade Contada], [Quantidade Atual], [Diferença], [Valor], [Operador], [Data], [Operação], [Loja], [Código Inventario], [Motivo], [Estoque], [Código Estoque], [Preço Compra], [Dividido por], [Data Operação], [Unidade])
+VALUES (@Código, @Código, @Produto, @ContadaQTDE, @AtualQTDE, @DiferencaQTDE, @Valor, @Operador, @Data, @Operacao, @Loja, @Código_Inventario, @Motivo, @Estoque, @Estoque, @Preço, @Fator, @DataOperacao, @Unidade)
 GO
 CREATE PROCEDURE [Inventario_Insert_contagem]
 @Código int = NULL,
@@ -11108,7 +11793,7 @@ CREATE PROCEDURE [Inventario_Insert_contagem]
 @DiferencaQTDE decimal(18,4) = NULL,
 @Valor decimal(18,4) = NULL,
 @Operador varchar(255) = NULL,
-@Cotacao datetime = NULL,
+@Data datetime = NULL,
 @Operacao varchar(255) = NULL,
 @Loja int = NULL,
 @NomeInventario varchar(255) = NULL,
@@ -11116,33 +11801,54 @@ CREATE PROCEDURE [Inventario_Insert_contagem]
 @Estoque decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @Fator decimal(18,4) = NULL,
-@Operacao2 datetime = NULL,
+@DataOperacao datetime = NULL,
 @Unidade varchar(255) = NULL,
 @UNDCompra bit = NULL
 AS
-INSERT INTO [Inventario] ([Código], [Produto], [Valor], [Operador], [Loja], [Motivo], [Estoque], [Unidade]) VALUES (@Código, @Produto, @Valor, @Operador, @Loja, @Motivo, @Estoque, @Unidade)
+-- one product's count of the pending (not yet applied) inventory @NomeInventario, as the inventory screen loads it back
+INSERT INTO [Inventario Pendente] ([Código Produto], [Nome Produto], [Inventário], [Estoque], [Diferença], [Valor], [Operador], [Data], [Operação], [Loja], [Nome Inventario], [Motivo], [Código Estoque], [Preço Compra], [Dividido Por], [Data Operação], [Unidade], [Un Compra])
+VALUES (@Código, @Produto, @ContadaQTDE, @AtualQTDE, @DiferencaQTDE, @Valor, @Operador, @Data, @Operacao, @Loja, @NomeInventario, @Motivo, @Estoque, @Preço, @Fator, @DataOperacao, @Unidade, @UNDCompra)
 GO
 CREATE PROCEDURE [Inventario_Mensal_SPED]
-@consultaSQL datetime = NULL,
-@consultaSQL2 varchar(255) = NULL,
-@CaixaNumero decimal(18,4) = NULL
+@DataReferencia datetime = NULL,
+@Continua varchar(1) = NULL,
+@Caixa int = NULL
 AS
-SELECT * FROM [Inventario]
+-- the month's closing stock for the SPED (Bloco H): each product's quantity and purchase price at @DataReferencia,
+-- written by the register @Caixa; @Continua 'N' starts it, 'S' resumes a failed run with the products still missing.
+-- [Invetario_SPED_Auxiliar] keeps its state: 1 running, 0 done (the program marks 2 on failure)
+IF @Continua = 'N'
+BEGIN
+DELETE FROM [INVETARIO_SPED] WHERE [Data_Referencia] = @DataReferencia
+DELETE FROM [Invetario_SPED_Auxiliar] WHERE [Data_Referencia] = @DataReferencia
+INSERT INTO [Invetario_SPED_Auxiliar] ([Data_Referencia], [STATUS]) VALUES (@DataReferencia, 1)
+END
+ELSE
+UPDATE [Invetario_SPED_Auxiliar] SET [STATUS] = 1 WHERE [Data_Referencia] = @DataReferencia
+INSERT INTO [INVETARIO_SPED] ([Data_Referencia], [Loja], [Código Produto], [Nome Produto], [Unidade], [Quantidade], [Valor Unitario], [Nº Caixa], [Gravar em moviment])
+SELECT @DataReferencia, E.[Loja], E.[Código Produto], E.[Nome Produto], E.[Unidade], ISNULL(E.[Quantidade Estoque], 0), ISNULL(E.[Preço Compra], 0), @Caixa, 1
+FROM [Estoque] E
+WHERE NOT EXISTS (SELECT 1 FROM [INVETARIO_SPED] S WHERE S.[Data_Referencia] = @DataReferencia AND S.[Loja] = E.[Loja] AND S.[Código Produto] = E.[Código Produto])
+UPDATE [Invetario_SPED_Auxiliar] SET [STATUS] = 0 WHERE [Data_Referencia] = @DataReferencia
 GO
 CREATE PROCEDURE [InventarioGeraNumero]
-@NewGuid varchar(255) = NULL
+@Guid varchar(50) = NULL
 AS
-SELECT * FROM [Inventario]
+-- a new inventory number, handed to the request @Guid
+INSERT INTO [Inventario Numeros] ([Guid], [Data]) VALUES (@Guid, GETDATE())
+SELECT [Código Inventario] FROM [Inventario Numeros] WHERE [Guid] = @Guid
 GO
 CREATE PROCEDURE [ItensHappyHour_AtualizaDisponivel]
-@CodigoProduto varchar(255) = NULL,
-@flgEntradaSaida varchar(255) = NULL,
-@Qtde varchar(255) = NULL,
+@CodigoProduto float = NULL,
+@flgEntradaSaida varchar(1) = NULL,
+@Qtde decimal(18,4) = NULL,
 @ContadorUnicoPai int = NULL,
-@ContadorUnicoFilho varchar(255) = NULL,
+@ContadorUnicoFilho int = NULL,
 @Mesa int = NULL
 AS
-SELECT * FROM [itenshappyhour] WHERE (@ContadorUnicoPai IS NULL OR [ContadorUnico] = @ContadorUnicoPai) AND (@Mesa IS NULL OR [MESA] = @Mesa)
+-- the happy-hour item the table's main item (@ContadorUnicoPai) gives: 'S' delivers @Qtde of it (as the item @ContadorUnicoFilho), 'E' takes it back
+UPDATE [itenshappyhour] SET [QTDDISPONIVEL] = ISNULL([QTDDISPONIVEL], 0) + CASE WHEN @flgEntradaSaida = 'E' THEN @Qtde ELSE -@Qtde END, [CONTADORPRODUTOS] = @ContadorUnicoFilho
+WHERE [CodProdutoHappyHour] = @CodigoProduto AND [ContadorUnico] = @ContadorUnicoPai AND [MESA] = @Mesa
 GO
 CREATE PROCEDURE [ItensHappyHour_DeleteF8]
 @MESA int = NULL
@@ -11153,7 +11859,10 @@ CREATE PROCEDURE [ItensHappyHour_Select]
 @Mesa int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [itenshappyhour] WHERE (@Mesa IS NULL OR [MESA] = @Mesa)
+-- the happy-hour items the table's items give, with what is still to deliver
+SELECT I.[CodProdutoHappyHour], I.[codloja] AS [CodLoja], I.[QtdOriginal], I.[QTDDISPONIVEL] AS [QtdDisponivel], E.[Nome Produto], I.[CodProdutoPai], I.[ContadorUnico]
+FROM [itenshappyhour] I LEFT JOIN [Estoque] E ON E.[Código Produto] = I.[CodProdutoHappyHour] AND E.[Loja] = I.[codloja]
+WHERE I.[MESA] = @Mesa AND I.[codloja] = @Loja
 GO
 CREATE PROCEDURE [ItensHappyHour_ZeraQuantidade]
 @Mesa int = NULL
@@ -11387,69 +12096,73 @@ SELECT 0 AS [Controle], 0 AS [Saldo]
 GO
 CREATE PROCEDURE [LivrosFiscais_Insert]
 @DiaMes datetime = NULL,
-@p2 varchar(255) = NULL,
-@NumeroCaixa varchar(255) = NULL,
-@Space varchar(255) = NULL,
+@Zero varchar(20) = NULL,
+@NumeroECFEstabelecimento varchar(20) = NULL,
+@Vazio1 varchar(100) = NULL,
 @Nº_Serie_ECF varchar(255) = NULL,
-@iSomaReducoes varchar(255) = NULL,
-@DaUltimaReducao varchar(255) = NULL,
-@Space2 varchar(255) = NULL,
-@NumeroReducoes varchar(255) = NULL,
-@Space3 varchar(255) = NULL,
-@Space4 varchar(255) = NULL,
-@Space5 varchar(255) = NULL,
+@SomaReducoes varchar(20) = NULL,
+@COOFinal varchar(20) = NULL,
+@Vazio2 varchar(100) = NULL,
+@NumeroReducoes int = NULL,
+@Vazio3 varchar(100) = NULL,
+@Vazio4 varchar(100) = NULL,
+@Vazio5 varchar(100) = NULL,
 @TG_Anterior decimal(18,4) = NULL,
-@DaUltimaReducao2 decimal(18,4) = NULL,
-@DaUltimaReducao3 decimal(18,4) = NULL,
-@DaUltimaReducao4 decimal(18,4) = NULL,
-@DaUltimaReducao5 decimal(18,4) = NULL,
+@TG_Final decimal(18,4) = NULL,
+@ValorContabil decimal(18,4) = NULL,
+@Isento decimal(18,4) = NULL,
+@NaoTributado decimal(18,4) = NULL,
 @ValorISS decimal(18,4) = NULL,
-@DaUltimaReducao6 decimal(18,4) = NULL,
-@dSomaSE_GT decimal(18,4) = NULL,
-@BASE_ICMS_Z decimal(18,4) = NULL,
-@BASE_ICMS_Z2 decimal(18,4) = NULL,
-@BASE_ICMS_Z3 decimal(18,4) = NULL,
-@Space6 varchar(255) = NULL,
-@Aliquotas_Z decimal(18,4) = NULL,
-@Aliquotas_Z2 decimal(18,4) = NULL,
-@Aliquotas_Z3 decimal(18,4) = NULL,
-@Aliquotas_Z4 decimal(18,4) = NULL,
-@Aliquotas_Z5 decimal(18,4) = NULL,
-@Aliquotas_Z6 decimal(18,4) = NULL,
-@Aliquotas_Z7 decimal(18,4) = NULL,
-@Aliquotas_Z8 decimal(18,4) = NULL,
-@Space7 varchar(255) = NULL,
-@BASE_ICMS_Z4 decimal(18,4) = NULL,
-@BASE_ICMS_Z5 decimal(18,4) = NULL,
-@BASE_ICMS_Z6 decimal(18,4) = NULL,
-@BASE_ICMS_Z7 decimal(18,4) = NULL,
-@BASE_ICMS_Z8 decimal(18,4) = NULL,
-@BASE_ICMS_Z9 decimal(18,4) = NULL,
-@BASE_ICMS_Z10 decimal(18,4) = NULL,
-@BASE_ICMS_Z11 decimal(18,4) = NULL,
-@Space8 varchar(255) = NULL,
-@BASE_ICMS_Z12 decimal(18,4) = NULL,
-@BASE_ICMS_Z13 decimal(18,4) = NULL,
-@BASE_ICMS_Z14 decimal(18,4) = NULL,
-@BASE_ICMS_Z15 decimal(18,4) = NULL,
-@BASE_ICMS_Z16 decimal(18,4) = NULL,
-@BASE_ICMS_Z17 decimal(18,4) = NULL,
-@BASE_ICMS_Z18 decimal(18,4) = NULL,
-@BASE_ICMS_Z19 decimal(18,4) = NULL,
-@Space9 varchar(255) = NULL,
-@p52 bit = NULL,
+@Cancelamentos decimal(18,4) = NULL,
+@BaseTributada decimal(18,4) = NULL,
+@BaseRetencao1 decimal(18,4) = NULL,
+@BaseRetencao2 decimal(18,4) = NULL,
+@BaseRetencao3 decimal(18,4) = NULL,
+@Vazio6 varchar(100) = NULL,
+@Aliquota1 decimal(18,4) = NULL,
+@Aliquota2 decimal(18,4) = NULL,
+@Aliquota3 decimal(18,4) = NULL,
+@Aliquota4 decimal(18,4) = NULL,
+@Aliquota5 decimal(18,4) = NULL,
+@Aliquota6 decimal(18,4) = NULL,
+@Aliquota7 decimal(18,4) = NULL,
+@Aliquota8 decimal(18,4) = NULL,
+@Vazio7 varchar(100) = NULL,
+@ValorICMS1 decimal(18,4) = NULL,
+@ValorICMS2 decimal(18,4) = NULL,
+@ValorICMS3 decimal(18,4) = NULL,
+@ValorICMS4 decimal(18,4) = NULL,
+@ValorICMS5 decimal(18,4) = NULL,
+@ValorICMS6 decimal(18,4) = NULL,
+@ValorICMS7 decimal(18,4) = NULL,
+@ValorICMS8 decimal(18,4) = NULL,
+@Vazio8 varchar(100) = NULL,
+@BaseICMS1 decimal(18,4) = NULL,
+@BaseICMS2 decimal(18,4) = NULL,
+@BaseICMS3 decimal(18,4) = NULL,
+@BaseICMS4 decimal(18,4) = NULL,
+@BaseICMS5 decimal(18,4) = NULL,
+@BaseICMS6 decimal(18,4) = NULL,
+@BaseICMS7 decimal(18,4) = NULL,
+@BaseICMS8 decimal(18,4) = NULL,
+@Vazio9 varchar(100) = NULL,
+@ListaImpAnterior bit = NULL,
 @EmitirLeituraMensal bit = NULL,
 @Loja int = NULL,
 @Nº_Caixa int = NULL,
-@p56 bit = NULL,
-@p57 datetime = NULL,
+@GravarEmMoviment bit = NULL,
+@DataOperacao datetime = NULL,
 @Operador varchar(255) = NULL,
 @Manual bit = NULL,
-@p60 bit = NULL,
-@p61 bit = NULL,
-@ModoSistema bit = NULL
+@ModoRestaurante bit = NULL,
+@ModoSelfService bit = NULL
 AS
-INSERT INTO [Livros Fiscais] ([Nº Serie ECF], [EmitirLeituraMensal], [Loja], [Nº Caixa], [Operador], [Manual]) VALUES (@Nº_Serie_ECF, @EmitirLeituraMensal, @Loja, @Nº_Caixa, @Operador, @Manual)
+-- the fiscal book's line of a Z reduction (reading of the day's ECF totals), in the fixed order 063's ECF classes send it:
+-- grand totals, exempt, non-taxed, ISS, cancellations, the withheld (ST) bases, and per tax rate its rate, ICMS and base;
+-- @ModoRestaurante/@ModoSelfService are the program's mode (an older edition sends its Fast-mode flag in the first)
+-- unused: @Zero @Vazio1 @Vazio2 @Vazio3 @Vazio4 @Vazio5 @Vazio6 @Vazio7 @Vazio8 @Vazio9 (blank placeholders of the record's layout, and its constant '0', for what the ECF does not give)
+INSERT INTO [Livros Fiscais] ([Data Movimento], [Nº ECF Estabelecimento], [Nº Serie ECF], [Soma Reducoes], [coo final], [Contador Z Final], [tg inicial], [tg final], [Valor Contabil], [Isento], [Nao Tributado], [ISS], [Cancelamentos], [Base Tributada], [Base Retencao 1], [Base Retencao 2], [Base Retencao 3], [Aliquota 1], [Aliquota 2], [Aliquota 3], [Aliquota 4], [Aliquota 5], [Aliquota 6], [Aliquota 7], [Aliquota 8], [Valor ICMS 1], [Valor ICMS 2], [Valor ICMS 3], [Valor ICMS 4], [Valor ICMS 5], [Valor ICMS 6], [Valor ICMS 7], [Valor ICMS 8], [Base ICMS 1], [Base ICMS 2], [Base ICMS 3], [Base ICMS 4], [Base ICMS 5], [Base ICMS 6], [Base ICMS 7], [Base ICMS 8], [Lista Impressao Anterior], [EmitirLeituraMensal], [Loja], [Nº Caixa], [Gravar em Moviment], [Data Operação], [Operador], [Manual], [Restaurante], [SelfService])
+VALUES (@DiaMes, @NumeroECFEstabelecimento, @Nº_Serie_ECF, @SomaReducoes, @COOFinal, @NumeroReducoes, @TG_Anterior, @TG_Final, @ValorContabil, @Isento, @NaoTributado, @ValorISS, @Cancelamentos, @BaseTributada, @BaseRetencao1, @BaseRetencao2, @BaseRetencao3, @Aliquota1, @Aliquota2, @Aliquota3, @Aliquota4, @Aliquota5, @Aliquota6, @Aliquota7, @Aliquota8, @ValorICMS1, @ValorICMS2, @ValorICMS3, @ValorICMS4, @ValorICMS5, @ValorICMS6, @ValorICMS7, @ValorICMS8, @BaseICMS1, @BaseICMS2, @BaseICMS3, @BaseICMS4, @BaseICMS5, @BaseICMS6, @BaseICMS7, @BaseICMS8, @ListaImpAnterior, @EmitirLeituraMensal, @Loja, @Nº_Caixa, @GravarEmMoviment, @DataOperacao, @Operador, @Manual, @ModoRestaurante, @ModoSelfService)
 GO
 CREATE PROCEDURE [Lojas_Carrega_Grade]
 AS
@@ -11651,16 +12364,113 @@ AND ((@Pesquisa = 'CRZ' AND [CRZ] = @Numero)
 ORDER BY [Data Movimento] DESC, [ID] DESC
 GO
 CREATE PROCEDURE [Mapa_Resumo_Insert]
-@ConfigDiaECF datetime = NULL,
-@Nº_Serie_ECF varchar(255) = NULL,
-@MF_Adicional varchar(255) = NULL,
-@Tipo_ECF int = NULL,
-@Marca_ECF varchar(255) = NULL,
-@Modelo_ECF varchar(255) = NULL,
-@Versao_do_SB int = NULL,
-@HoraSB varchar(255) = NULL
+@Data_Movimento datetime = NULL,
+@Nº_Serie_ECF varchar(100) = NULL,
+@MF_Adicional varchar(100) = NULL,
+@Tipo_ECF varchar(100) = NULL,
+@Marca_ECF varchar(100) = NULL,
+@Modelo_ECF varchar(100) = NULL,
+@Versao_do_SB varchar(100) = NULL,
+@Data_Hora_Instalacao_SB datetime = NULL,
+@Nº_ECF int = NULL,
+@Nº_Ordem_Usuario int = NULL,
+@CRZ int = NULL,
+@COO int = NULL,
+@CRO int = NULL,
+@Data_Hora_Emissao_Z datetime = NULL,
+@Venda_Bruta varchar(100) = NULL,
+@Totalizador_Geral decimal(18,4) = NULL,
+@Z_Automatica varchar(100) = NULL,
+@TP_01 varchar(100) = NULL,
+@TP_02 varchar(100) = NULL,
+@TP_03 varchar(100) = NULL,
+@TP_04 varchar(100) = NULL,
+@TP_05 varchar(100) = NULL,
+@TP_06 varchar(100) = NULL,
+@TP_07 varchar(100) = NULL,
+@TP_08 varchar(100) = NULL,
+@TP_09 varchar(100) = NULL,
+@TP_10 varchar(100) = NULL,
+@TP_11 varchar(100) = NULL,
+@TP_12 varchar(100) = NULL,
+@TP_13 varchar(100) = NULL,
+@TP_14 varchar(100) = NULL,
+@TP_15 varchar(100) = NULL,
+@TP_16 varchar(100) = NULL,
+@Tipo_TP_01 varchar(10) = NULL,
+@Tipo_TP_02 varchar(10) = NULL,
+@Tipo_TP_03 varchar(10) = NULL,
+@Tipo_TP_04 varchar(10) = NULL,
+@Tipo_TP_05 varchar(10) = NULL,
+@Tipo_TP_06 varchar(10) = NULL,
+@Tipo_TP_07 varchar(10) = NULL,
+@Tipo_TP_08 varchar(10) = NULL,
+@Tipo_TP_09 varchar(10) = NULL,
+@Tipo_TP_10 varchar(10) = NULL,
+@Tipo_TP_11 varchar(10) = NULL,
+@Tipo_TP_12 varchar(10) = NULL,
+@Tipo_TP_13 varchar(10) = NULL,
+@Tipo_TP_14 varchar(10) = NULL,
+@Tipo_TP_15 varchar(10) = NULL,
+@Tipo_TP_16 varchar(10) = NULL,
+@Base_Calculo_TP_01 decimal(18,4) = NULL,
+@Base_Calculo_TP_02 decimal(18,4) = NULL,
+@Base_Calculo_TP_03 decimal(18,4) = NULL,
+@Base_Calculo_TP_04 decimal(18,4) = NULL,
+@Base_Calculo_TP_05 decimal(18,4) = NULL,
+@Base_Calculo_TP_06 decimal(18,4) = NULL,
+@Base_Calculo_TP_07 decimal(18,4) = NULL,
+@Base_Calculo_TP_08 decimal(18,4) = NULL,
+@Base_Calculo_TP_09 decimal(18,4) = NULL,
+@Base_Calculo_TP_10 decimal(18,4) = NULL,
+@Base_Calculo_TP_11 decimal(18,4) = NULL,
+@Base_Calculo_TP_12 decimal(18,4) = NULL,
+@Base_Calculo_TP_13 decimal(18,4) = NULL,
+@Base_Calculo_TP_14 decimal(18,4) = NULL,
+@Base_Calculo_TP_15 decimal(18,4) = NULL,
+@Base_Calculo_TP_16 decimal(18,4) = NULL,
+@Nº_Caixa int = NULL,
+@Nº_Loja int = NULL,
+@Totalizador_de_Insencao_de_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Nao_Incidencia_de_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Substituicao_Tributaria_de_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Insencao_de_ISSQN decimal(18,4) = NULL,
+@Totalizador_de_Nao_Incidencia_de_ISSQN decimal(18,4) = NULL,
+@Totalizador_de_Substituicao_Tributaria_de_ISSQN decimal(18,4) = NULL,
+@Totalizador_de_Descontos_em_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Descontos_em_ISSQN decimal(18,4) = NULL,
+@Totalizador_de_Acrescimos_em_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Acrescimos_em_ISSQN decimal(18,4) = NULL,
+@Totalizador_de_Cancelamentos_em_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Cancelamentos_em_ISSQN decimal(18,4) = NULL,
+@Totalizadores_Parciais_Nao_Sujeitos_ao_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Sangria decimal(18,4) = NULL,
+@Totalizador_de_Suprimento decimal(18,4) = NULL,
+@Totalizador_de_Cancelamentos_de_Nao_Fiscais decimal(18,4) = NULL,
+@Totalizador_de_Descontos_de_Nao_Fiscais decimal(18,4) = NULL,
+@Totalizador_de_Acrescimos_de_Nao_Fiscais decimal(18,4) = NULL,
+@Incidencia_Desconto_ISSQN varchar(100) = NULL,
+@CNPJ varchar(20) = NULL,
+@IE varchar(20) = NULL,
+@Venda_Líquida varchar(100) = NULL,
+@Gravar_em_Moviment bit = NULL,
+@Gravado_Operador bit = NULL,
+@Destino_Servidor int = NULL,
+@NFCe bit = NULL,
+@SAT bit = NULL
 AS
-INSERT INTO [Mapa Resumo] ([Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB]) VALUES (@Nº_Serie_ECF, @MF_Adicional, @Tipo_ECF, @Marca_ECF, @Modelo_ECF, @Versao_do_SB)
+-- unused: @Gravado_Operador (the local map of the Z has no column for who recorded it; [Manual] marks hand-entered ones)
+-- unused: @NFCe @SAT (the terminal's mode, kept in its settings, not in the map of the Z)
+INSERT INTO [Mapa Resumo Local] ([Data Movimento], [Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB], [Data/Hora Instalacao SB], [Nº ECF], [Nº Ordem Usuario], [CRZ], [COO], [CRO], [Data/Hora Emissao Z], [Venda Bruta], [Totalizador Geral], [Z Automatica], [TP 01], [TP 02], [TP 03], [TP 04], [TP 05], [TP 06], [TP 07], [TP 08], [TP 09], [TP 10], [TP 11], [TP 12], [TP 13], [TP 14], [TP 15], [TP 16], [Tipo TP 01], [Tipo TP 02], [Tipo TP 03], [Tipo TP 04], [Tipo TP 05], [Tipo TP 06], [Tipo TP 07], [Tipo TP 08], [Tipo TP 09], [Tipo TP 10], [Tipo TP 11], [Tipo TP 12], [Tipo TP 13], [Tipo TP 14], [Tipo TP 15], [Tipo TP 16], [Base Calculo TP 01], [Base Calculo TP 02], [Base Calculo TP 03], [Base Calculo TP 04], [Base Calculo TP 05], [Base Calculo TP 06], [Base Calculo TP 07], [Base Calculo TP 08], [Base Calculo TP 09], [Base Calculo TP 10], [Base Calculo TP 11], [Base Calculo TP 12], [Base Calculo TP 13], [Base Calculo TP 14], [Base Calculo TP 15], [Base Calculo TP 16], [Nº Caixa], [Nº Loja], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ISSQN], [Totalizador de Nao Incidencia de ISSQN], [Totalizador de Substituicao Tributaria de ISSQN], [Totalizador de Descontos em ICMS], [Totalizador de Descontos em ISSQN], [Totalizador de Acrescimos em ICMS], [Totalizador de Acrescimos em ISSQN], [Totalizador de Cancelamentos em ICMS], [Totalizador de Cancelamentos em ISSQN], [Totalizadores Parciais Nao Sujeitos ao ICMS], [Totalizador de Sangria], [Totalizador de Suprimento], [Totalizador de Cancelamentos de Nao Fiscais], [Totalizador de Descontos de Nao Fiscais], [Totalizador de Acrescimos de Nao Fiscais], [Incidencia Desconto ISSQN], [CNPJ], [IE], [Venda Líquida], [Gravar em Moviment], [Manual])
+VALUES (@Data_Movimento, @Nº_Serie_ECF, @MF_Adicional, @Tipo_ECF, @Marca_ECF, @Modelo_ECF, @Versao_do_SB, @Data_Hora_Instalacao_SB, @Nº_ECF, @Nº_Ordem_Usuario, @CRZ, @COO, @CRO, @Data_Hora_Emissao_Z, @Venda_Bruta, @Totalizador_Geral, @Z_Automatica, @TP_01, @TP_02, @TP_03, @TP_04, @TP_05, @TP_06, @TP_07, @TP_08, @TP_09, @TP_10, @TP_11, @TP_12, @TP_13, @TP_14, @TP_15, @TP_16, @Tipo_TP_01, @Tipo_TP_02, @Tipo_TP_03, @Tipo_TP_04, @Tipo_TP_05, @Tipo_TP_06, @Tipo_TP_07, @Tipo_TP_08, @Tipo_TP_09, @Tipo_TP_10, @Tipo_TP_11, @Tipo_TP_12, @Tipo_TP_13, @Tipo_TP_14, @Tipo_TP_15, @Tipo_TP_16, @Base_Calculo_TP_01, @Base_Calculo_TP_02, @Base_Calculo_TP_03, @Base_Calculo_TP_04, @Base_Calculo_TP_05, @Base_Calculo_TP_06, @Base_Calculo_TP_07, @Base_Calculo_TP_08, @Base_Calculo_TP_09, @Base_Calculo_TP_10, @Base_Calculo_TP_11, @Base_Calculo_TP_12, @Base_Calculo_TP_13, @Base_Calculo_TP_14, @Base_Calculo_TP_15, @Base_Calculo_TP_16, @Nº_Caixa, @Nº_Loja, @Totalizador_de_Insencao_de_ICMS, @Totalizador_de_Nao_Incidencia_de_ICMS, @Totalizador_de_Substituicao_Tributaria_de_ICMS, @Totalizador_de_Insencao_de_ISSQN, @Totalizador_de_Nao_Incidencia_de_ISSQN, @Totalizador_de_Substituicao_Tributaria_de_ISSQN, @Totalizador_de_Descontos_em_ICMS, @Totalizador_de_Descontos_em_ISSQN, @Totalizador_de_Acrescimos_em_ICMS, @Totalizador_de_Acrescimos_em_ISSQN, @Totalizador_de_Cancelamentos_em_ICMS, @Totalizador_de_Cancelamentos_em_ISSQN, @Totalizadores_Parciais_Nao_Sujeitos_ao_ICMS, @Totalizador_de_Sangria, @Totalizador_de_Suprimento, @Totalizador_de_Cancelamentos_de_Nao_Fiscais, @Totalizador_de_Descontos_de_Nao_Fiscais, @Totalizador_de_Acrescimos_de_Nao_Fiscais, @Incidencia_Desconto_ISSQN, @CNPJ, @IE, @Venda_Líquida, @Gravar_em_Moviment, 0)
+-- @Destino_Servidor 1 (a Z typed by hand in the back office): the map goes to the server's
+-- [Mapa Resumo] of the store at once, as a register's transfer of its local map does
+IF @Destino_Servidor = 1
+BEGIN
+    INSERT INTO [Mapa Resumo] ([Data Movimento], [Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB], [Data/Hora Instalacao SB], [Nº ECF], [Nº Ordem Usuario], [CRZ], [COO], [CRO], [Data/Hora Emissao Z], [Venda Bruta], [Totalizador Geral], [Z Automatica], [TP 01], [TP 02], [TP 03], [TP 04], [TP 05], [TP 06], [TP 07], [TP 08], [TP 09], [TP 10], [TP 11], [TP 12], [TP 13], [TP 14], [TP 15], [TP 16], [Tipo TP 01], [Tipo TP 02], [Tipo TP 03], [Tipo TP 04], [Tipo TP 05], [Tipo TP 06], [Tipo TP 07], [Tipo TP 08], [Tipo TP 09], [Tipo TP 10], [Tipo TP 11], [Tipo TP 12], [Tipo TP 13], [Tipo TP 14], [Tipo TP 15], [Tipo TP 16], [Base Calculo TP 01], [Base Calculo TP 02], [Base Calculo TP 03], [Base Calculo TP 04], [Base Calculo TP 05], [Base Calculo TP 06], [Base Calculo TP 07], [Base Calculo TP 08], [Base Calculo TP 09], [Base Calculo TP 10], [Base Calculo TP 11], [Base Calculo TP 12], [Base Calculo TP 13], [Base Calculo TP 14], [Base Calculo TP 15], [Base Calculo TP 16], [Nº Caixa], [Nº Loja], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ISSQN], [Totalizador de Nao Incidencia de ISSQN], [Totalizador de Substituicao Tributaria de ISSQN], [Totalizador de Descontos em ICMS], [Totalizador de Descontos em ISSQN], [Totalizador de Acrescimos em ICMS], [Totalizador de Acrescimos em ISSQN], [Totalizador de Cancelamentos em ICMS], [Totalizador de Cancelamentos em ISSQN], [Totalizadores Parciais Nao Sujeitos ao ICMS], [Totalizador de Sangria], [Totalizador de Suprimento], [Totalizador de Cancelamentos de Nao Fiscais], [Totalizador de Descontos de Nao Fiscais], [Totalizador de Acrescimos de Nao Fiscais], [Incidencia Desconto ISSQN], [CNPJ], [IE], [Venda Líquida], [Gravar em Moviment], [Manual], [Código Loja])
+    SELECT [Data Movimento], [Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB], [Data/Hora Instalacao SB], [Nº ECF], [Nº Ordem Usuario], [CRZ], [COO], [CRO], [Data/Hora Emissao Z], [Venda Bruta], [Totalizador Geral], [Z Automatica], [TP 01], [TP 02], [TP 03], [TP 04], [TP 05], [TP 06], [TP 07], [TP 08], [TP 09], [TP 10], [TP 11], [TP 12], [TP 13], [TP 14], [TP 15], [TP 16], [Tipo TP 01], [Tipo TP 02], [Tipo TP 03], [Tipo TP 04], [Tipo TP 05], [Tipo TP 06], [Tipo TP 07], [Tipo TP 08], [Tipo TP 09], [Tipo TP 10], [Tipo TP 11], [Tipo TP 12], [Tipo TP 13], [Tipo TP 14], [Tipo TP 15], [Tipo TP 16], [Base Calculo TP 01], [Base Calculo TP 02], [Base Calculo TP 03], [Base Calculo TP 04], [Base Calculo TP 05], [Base Calculo TP 06], [Base Calculo TP 07], [Base Calculo TP 08], [Base Calculo TP 09], [Base Calculo TP 10], [Base Calculo TP 11], [Base Calculo TP 12], [Base Calculo TP 13], [Base Calculo TP 14], [Base Calculo TP 15], [Base Calculo TP 16], [Nº Caixa], [Nº Loja], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ISSQN], [Totalizador de Nao Incidencia de ISSQN], [Totalizador de Substituicao Tributaria de ISSQN], [Totalizador de Descontos em ICMS], [Totalizador de Descontos em ISSQN], [Totalizador de Acrescimos em ICMS], [Totalizador de Acrescimos em ISSQN], [Totalizador de Cancelamentos em ICMS], [Totalizador de Cancelamentos em ISSQN], [Totalizadores Parciais Nao Sujeitos ao ICMS], [Totalizador de Sangria], [Totalizador de Suprimento], [Totalizador de Cancelamentos de Nao Fiscais], [Totalizador de Descontos de Nao Fiscais], [Totalizador de Acrescimos de Nao Fiscais], [Incidencia Desconto ISSQN], [CNPJ], [IE], [Venda Líquida], [Gravar em Moviment], [Manual], [Nº Loja] FROM [Mapa Resumo Local] WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [CRZ] = @CRZ
+    DELETE FROM [Mapa Resumo Local] WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [CRZ] = @CRZ
+END
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select]
 @Loja int = NULL
@@ -11678,96 +12488,93 @@ GO
 CREATE PROCEDURE [Mapa_Resumo_Update]
 @ID int = NULL,
 @Data_Movimento datetime = NULL,
-@Nº_Serie_ECF varchar(255) = NULL,
-@p4 varchar(255) = NULL,
-@Tipo_ECF int = NULL,
-@Marca_ECF varchar(255) = NULL,
-@Modelo_ECF varchar(255) = NULL,
-@VersaoSoftwareBasico varchar(255) = NULL,
-@DataSoftwareBasico datetime = NULL,
-@NumeroECF decimal(18,4) = NULL,
+@Nº_Serie_ECF varchar(100) = NULL,
+@MF_Adicional varchar(100) = NULL,
+@Tipo_ECF varchar(100) = NULL,
+@Marca_ECF varchar(100) = NULL,
+@Modelo_ECF varchar(100) = NULL,
+@Versao_do_SB varchar(100) = NULL,
+@Data_Hora_Instalacao_SB datetime = NULL,
+@Nº_ECF int = NULL,
 @Nº_Ordem_Usuario int = NULL,
 @CRZ int = NULL,
 @COO int = NULL,
 @CRO int = NULL,
 @Data_Hora_Emissao_Z datetime = NULL,
-@Venda_Bruta varchar(255) = NULL,
+@Venda_Bruta varchar(100) = NULL,
 @Totalizador_Geral decimal(18,4) = NULL,
-@TP_01 varchar(255) = NULL,
-@TP_02 varchar(255) = NULL,
-@TP_03 varchar(255) = NULL,
-@TP_04 varchar(255) = NULL,
-@TP_05 varchar(255) = NULL,
-@TP_06 varchar(255) = NULL,
-@TP_07 varchar(255) = NULL,
-@TP_08 varchar(255) = NULL,
-@TP_09 varchar(255) = NULL,
-@TP_10 varchar(255) = NULL,
-@TP_11 varchar(255) = NULL,
-@TP_12 varchar(255) = NULL,
-@TP_13 varchar(255) = NULL,
-@TP_14 varchar(255) = NULL,
-@TP_15 varchar(255) = NULL,
-@TP_16 varchar(255) = NULL,
-@TP01 varchar(255) = NULL,
-@TP02 varchar(255) = NULL,
-@TP03 varchar(255) = NULL,
-@TP04 varchar(255) = NULL,
-@TP05 varchar(255) = NULL,
-@TP06 varchar(255) = NULL,
-@TP07 varchar(255) = NULL,
-@TP08 varchar(255) = NULL,
-@TP09 varchar(255) = NULL,
-@TP10 varchar(255) = NULL,
-@TP11 varchar(255) = NULL,
-@TP12 varchar(255) = NULL,
-@TP13 varchar(255) = NULL,
-@TP14 varchar(255) = NULL,
-@TP15 varchar(255) = NULL,
-@TP16 varchar(255) = NULL,
-@CalculoBaseTP01 decimal(18,4) = NULL,
-@CalculoBaseTP02 decimal(18,4) = NULL,
-@CalculoBaseTP03 decimal(18,4) = NULL,
-@CalculoBaseTP04 decimal(18,4) = NULL,
-@CalculoBaseTP05 decimal(18,4) = NULL,
-@CalculoBaseTP06 decimal(18,4) = NULL,
-@CalculoBaseTP07 decimal(18,4) = NULL,
-@CalculoBaseTP08 decimal(18,4) = NULL,
-@CalculoBaseTP09 decimal(18,4) = NULL,
-@CalculoBaseTP10 decimal(18,4) = NULL,
-@CalculoBaseTP11 decimal(18,4) = NULL,
-@CalculoBaseTP12 decimal(18,4) = NULL,
-@CalculoBaseTP13 decimal(18,4) = NULL,
-@CalculoBaseTP14 decimal(18,4) = NULL,
-@CalculoBaseTP15 decimal(18,4) = NULL,
-@CalculoBaseTP16 decimal(18,4) = NULL,
-@NumeroCaixa decimal(18,4) = NULL,
+@TP_01 varchar(100) = NULL,
+@TP_02 varchar(100) = NULL,
+@TP_03 varchar(100) = NULL,
+@TP_04 varchar(100) = NULL,
+@TP_05 varchar(100) = NULL,
+@TP_06 varchar(100) = NULL,
+@TP_07 varchar(100) = NULL,
+@TP_08 varchar(100) = NULL,
+@TP_09 varchar(100) = NULL,
+@TP_10 varchar(100) = NULL,
+@TP_11 varchar(100) = NULL,
+@TP_12 varchar(100) = NULL,
+@TP_13 varchar(100) = NULL,
+@TP_14 varchar(100) = NULL,
+@TP_15 varchar(100) = NULL,
+@TP_16 varchar(100) = NULL,
+@Tipo_TP_01 varchar(10) = NULL,
+@Tipo_TP_02 varchar(10) = NULL,
+@Tipo_TP_03 varchar(10) = NULL,
+@Tipo_TP_04 varchar(10) = NULL,
+@Tipo_TP_05 varchar(10) = NULL,
+@Tipo_TP_06 varchar(10) = NULL,
+@Tipo_TP_07 varchar(10) = NULL,
+@Tipo_TP_08 varchar(10) = NULL,
+@Tipo_TP_09 varchar(10) = NULL,
+@Tipo_TP_10 varchar(10) = NULL,
+@Tipo_TP_11 varchar(10) = NULL,
+@Tipo_TP_12 varchar(10) = NULL,
+@Tipo_TP_13 varchar(10) = NULL,
+@Tipo_TP_14 varchar(10) = NULL,
+@Tipo_TP_15 varchar(10) = NULL,
+@Tipo_TP_16 varchar(10) = NULL,
+@Base_Calculo_TP_01 decimal(18,4) = NULL,
+@Base_Calculo_TP_02 decimal(18,4) = NULL,
+@Base_Calculo_TP_03 decimal(18,4) = NULL,
+@Base_Calculo_TP_04 decimal(18,4) = NULL,
+@Base_Calculo_TP_05 decimal(18,4) = NULL,
+@Base_Calculo_TP_06 decimal(18,4) = NULL,
+@Base_Calculo_TP_07 decimal(18,4) = NULL,
+@Base_Calculo_TP_08 decimal(18,4) = NULL,
+@Base_Calculo_TP_09 decimal(18,4) = NULL,
+@Base_Calculo_TP_10 decimal(18,4) = NULL,
+@Base_Calculo_TP_11 decimal(18,4) = NULL,
+@Base_Calculo_TP_12 decimal(18,4) = NULL,
+@Base_Calculo_TP_13 decimal(18,4) = NULL,
+@Base_Calculo_TP_14 decimal(18,4) = NULL,
+@Base_Calculo_TP_15 decimal(18,4) = NULL,
+@Base_Calculo_TP_16 decimal(18,4) = NULL,
+@Nº_Caixa int = NULL,
 @Totalizador_de_Insencao_de_ICMS decimal(18,4) = NULL,
 @Totalizador_de_Nao_Incidencia_de_ICMS decimal(18,4) = NULL,
 @Totalizador_de_Substituicao_Tributaria_de_ICMS decimal(18,4) = NULL,
 @Totalizador_de_Insencao_de_ISSQN decimal(18,4) = NULL,
 @Totalizador_de_Nao_Incidencia_de_ISSQN decimal(18,4) = NULL,
 @Totalizador_de_Substituicao_Tributaria_de_ISSQN decimal(18,4) = NULL,
-@TotalizadorDescontoICMS decimal(18,4) = NULL,
-@TotalizadorDescontoISSQN decimal(18,4) = NULL,
+@Totalizador_de_Descontos_em_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Descontos_em_ISSQN decimal(18,4) = NULL,
 @Totalizador_de_Acrescimos_em_ICMS decimal(18,4) = NULL,
 @Totalizador_de_Acrescimos_em_ISSQN decimal(18,4) = NULL,
-@TotalizadorCancelamentoICMS decimal(18,4) = NULL,
-@TotalizadorCancelamentoISSQN decimal(18,4) = NULL,
-@p79 varchar(255) = NULL,
-@p80 varchar(255) = NULL,
+@Totalizador_de_Cancelamentos_em_ICMS decimal(18,4) = NULL,
+@Totalizador_de_Cancelamentos_em_ISSQN decimal(18,4) = NULL,
+@Totalizadores_Parciais_Nao_Sujeitos_ao_ICMS decimal(18,4) = NULL,
 @Totalizador_de_Sangria decimal(18,4) = NULL,
 @Totalizador_de_Suprimento decimal(18,4) = NULL,
-@p83 varchar(255) = NULL,
-@p84 varchar(255) = NULL,
-@p85 varchar(255) = NULL,
-@p86 varchar(255) = NULL,
-@p87 varchar(255) = NULL,
-@p88 varchar(255) = NULL,
-@s varchar(255) = NULL,
-@Venda_Líquida varchar(255) = NULL
+@Totalizador_de_Cancelamentos_de_Nao_Fiscais decimal(18,4) = NULL,
+@Totalizador_de_Descontos_de_Nao_Fiscais decimal(18,4) = NULL,
+@Totalizador_de_Acrescimos_de_Nao_Fiscais decimal(18,4) = NULL,
+@Incidencia_Desconto_ISSQN varchar(100) = NULL,
+@Venda_Líquida varchar(100) = NULL
 AS
-UPDATE [Mapa Resumo] SET [Data Movimento] = @Data_Movimento, [Tipo ECF] = @Tipo_ECF, [Marca ECF] = @Marca_ECF, [Modelo ECF] = @Modelo_ECF, [CRZ] = @CRZ, [COO] = @COO, [CRO] = @CRO, [Data/Hora Emissao Z] = @Data_Hora_Emissao_Z, [Venda Bruta] = @Venda_Bruta, [Totalizador Geral] = @Totalizador_Geral, [TP 01] = @TP_01, [TP 02] = @TP_02, [TP 03] = @TP_03, [TP 04] = @TP_04, [TP 05] = @TP_05, [TP 06] = @TP_06, [TP 07] = @TP_07, [TP 08] = @TP_08, [TP 09] = @TP_09, [TP 10] = @TP_10, [TP 11] = @TP_11, [TP 12] = @TP_12, [TP 13] = @TP_13, [TP 14] = @TP_14, [TP 15] = @TP_15, [TP 16] = @TP_16, [Totalizador de Insencao de ICMS] = @Totalizador_de_Insencao_de_ICMS, [Totalizador de Nao Incidencia de ICMS] = @Totalizador_de_Nao_Incidencia_de_ICMS, [Totalizador de Substituicao Tributaria de ICMS] = @Totalizador_de_Substituicao_Tributaria_de_ICMS, [Totalizador de Insencao de ISSQN] = @Totalizador_de_Insencao_de_ISSQN, [Totalizador de Nao Incidencia de ISSQN] = @Totalizador_de_Nao_Incidencia_de_ISSQN, [Totalizador de Substituicao Tributaria de ISSQN] = @Totalizador_de_Substituicao_Tributaria_de_ISSQN, [Totalizador de Acrescimos em ICMS] = @Totalizador_de_Acrescimos_em_ICMS, [Totalizador de Acrescimos em ISSQN] = @Totalizador_de_Acrescimos_em_ISSQN, [Totalizador de Sangria] = @Totalizador_de_Sangria, [Totalizador de Suprimento] = @Totalizador_de_Suprimento, [Venda Líquida] = @Venda_Líquida WHERE [ID] = @ID AND [Nº Serie ECF] = @Nº_Serie_ECF AND [Nº Ordem Usuario] = @Nº_Ordem_Usuario
+UPDATE [Mapa Resumo] SET [Data Movimento] = @Data_Movimento, [Nº Serie ECF] = @Nº_Serie_ECF, [MF Adicional] = @MF_Adicional, [Tipo ECF] = @Tipo_ECF, [Marca ECF] = @Marca_ECF, [Modelo ECF] = @Modelo_ECF, [Versao do SB] = @Versao_do_SB, [Data/Hora Instalacao SB] = @Data_Hora_Instalacao_SB, [Nº ECF] = @Nº_ECF, [Nº Ordem Usuario] = @Nº_Ordem_Usuario, [CRZ] = @CRZ, [COO] = @COO, [CRO] = @CRO, [Data/Hora Emissao Z] = @Data_Hora_Emissao_Z, [Venda Bruta] = @Venda_Bruta, [Totalizador Geral] = @Totalizador_Geral, [TP 01] = @TP_01, [TP 02] = @TP_02, [TP 03] = @TP_03, [TP 04] = @TP_04, [TP 05] = @TP_05, [TP 06] = @TP_06, [TP 07] = @TP_07, [TP 08] = @TP_08, [TP 09] = @TP_09, [TP 10] = @TP_10, [TP 11] = @TP_11, [TP 12] = @TP_12, [TP 13] = @TP_13, [TP 14] = @TP_14, [TP 15] = @TP_15, [TP 16] = @TP_16, [Tipo TP 01] = @Tipo_TP_01, [Tipo TP 02] = @Tipo_TP_02, [Tipo TP 03] = @Tipo_TP_03, [Tipo TP 04] = @Tipo_TP_04, [Tipo TP 05] = @Tipo_TP_05, [Tipo TP 06] = @Tipo_TP_06, [Tipo TP 07] = @Tipo_TP_07, [Tipo TP 08] = @Tipo_TP_08, [Tipo TP 09] = @Tipo_TP_09, [Tipo TP 10] = @Tipo_TP_10, [Tipo TP 11] = @Tipo_TP_11, [Tipo TP 12] = @Tipo_TP_12, [Tipo TP 13] = @Tipo_TP_13, [Tipo TP 14] = @Tipo_TP_14, [Tipo TP 15] = @Tipo_TP_15, [Tipo TP 16] = @Tipo_TP_16, [Base Calculo TP 01] = @Base_Calculo_TP_01, [Base Calculo TP 02] = @Base_Calculo_TP_02, [Base Calculo TP 03] = @Base_Calculo_TP_03, [Base Calculo TP 04] = @Base_Calculo_TP_04, [Base Calculo TP 05] = @Base_Calculo_TP_05, [Base Calculo TP 06] = @Base_Calculo_TP_06, [Base Calculo TP 07] = @Base_Calculo_TP_07, [Base Calculo TP 08] = @Base_Calculo_TP_08, [Base Calculo TP 09] = @Base_Calculo_TP_09, [Base Calculo TP 10] = @Base_Calculo_TP_10, [Base Calculo TP 11] = @Base_Calculo_TP_11, [Base Calculo TP 12] = @Base_Calculo_TP_12, [Base Calculo TP 13] = @Base_Calculo_TP_13, [Base Calculo TP 14] = @Base_Calculo_TP_14, [Base Calculo TP 15] = @Base_Calculo_TP_15, [Base Calculo TP 16] = @Base_Calculo_TP_16, [Nº Caixa] = @Nº_Caixa, [Totalizador de Insencao de ICMS] = @Totalizador_de_Insencao_de_ICMS, [Totalizador de Nao Incidencia de ICMS] = @Totalizador_de_Nao_Incidencia_de_ICMS, [Totalizador de Substituicao Tributaria de ICMS] = @Totalizador_de_Substituicao_Tributaria_de_ICMS, [Totalizador de Insencao de ISSQN] = @Totalizador_de_Insencao_de_ISSQN, [Totalizador de Nao Incidencia de ISSQN] = @Totalizador_de_Nao_Incidencia_de_ISSQN, [Totalizador de Substituicao Tributaria de ISSQN] = @Totalizador_de_Substituicao_Tributaria_de_ISSQN, [Totalizador de Descontos em ICMS] = @Totalizador_de_Descontos_em_ICMS, [Totalizador de Descontos em ISSQN] = @Totalizador_de_Descontos_em_ISSQN, [Totalizador de Acrescimos em ICMS] = @Totalizador_de_Acrescimos_em_ICMS, [Totalizador de Acrescimos em ISSQN] = @Totalizador_de_Acrescimos_em_ISSQN, [Totalizador de Cancelamentos em ICMS] = @Totalizador_de_Cancelamentos_em_ICMS, [Totalizador de Cancelamentos em ISSQN] = @Totalizador_de_Cancelamentos_em_ISSQN, [Totalizadores Parciais Nao Sujeitos ao ICMS] = @Totalizadores_Parciais_Nao_Sujeitos_ao_ICMS, [Totalizador de Sangria] = @Totalizador_de_Sangria, [Totalizador de Suprimento] = @Totalizador_de_Suprimento, [Totalizador de Cancelamentos de Nao Fiscais] = @Totalizador_de_Cancelamentos_de_Nao_Fiscais, [Totalizador de Descontos de Nao Fiscais] = @Totalizador_de_Descontos_de_Nao_Fiscais, [Totalizador de Acrescimos de Nao Fiscais] = @Totalizador_de_Acrescimos_de_Nao_Fiscais, [Incidencia Desconto ISSQN] = @Incidencia_Desconto_ISSQN, [Venda Líquida] = @Venda_Líquida
+WHERE [ID] = @ID
 GO
 CREATE PROCEDURE [MapaMesaSelecionaUltimoPedido]
 @Mesa int = NULL
@@ -11775,59 +12582,116 @@ AS
 SELECT MAX([Data/Hora]) AS [Data/Hora] FROM [Movimentação] WHERE [MESA] = @Mesa AND ISNULL([Encerrado], 0) = 0
 GO
 CREATE PROCEDURE [MapaResumo_DeletarDuplicados]
-@Function varchar(255) = NULL
 AS
-SELECT * FROM [Mapa Resumo]
+DELETE FROM [Mapa Resumo]
+WHERE [ID] NOT IN (SELECT x.[ID] FROM (SELECT MIN([ID]) AS [ID] FROM [Mapa Resumo] GROUP BY [Nº Serie ECF], [CRZ], [Data Movimento]) x)
 GO
 CREATE PROCEDURE [MesasAgrupadasSelect]
-@Mesa_Agrupada_1 varchar(255) = NULL
+@Mesa_Agrupada_1 varchar(100) = NULL
 AS
-SELECT * FROM [Mesas Agrupadas]
+SELECT [Mesa Principal], [Mesa Agrupada] FROM [Mesas Agrupadas] WHERE [Mesa Agrupada] = @Mesa_Agrupada_1
 GO
 CREATE PROCEDURE [MIX_MODELO_LOJA_Alinhar]
-@GetRowCellDisplayText varchar(255) = NULL
+@COD_LOJA int = NULL
 AS
-SELECT * FROM [MIX_MODELO_LOJA]
+UPDATE [MIX_MODELO_LOJA] SET [DT_ULTIMA_ATUALIZACAO] = GETDATE(), [Marcar] = 0 WHERE [Código Loja] = @COD_LOJA
 GO
 CREATE PROCEDURE [MIX_MODELO_LOJA_Excluir]
-@Código_Loja int = NULL,
-@COD_LOJA varchar(255) = NULL,
-@ID_MIX varchar(255) = NULL,
-@GRUPO varchar(255) = NULL,
-@SUBGRUPO varchar(255) = NULL,
+@COD_CENTRAL int = NULL,
+@COD_LOJA int = NULL,
+@COD_MODELO varchar(50) = NULL,
+@ID_MIX int = NULL,
+@GRUPO varchar(100) = NULL,
+@SUBGRUPO varchar(100) = NULL,
 @CODPRODUTO float = NULL
 AS
-DELETE FROM [MIX_MODELO_LOJA] WHERE [Código Loja] = @Código_Loja AND [Código Produto] = @CODPRODUTO
+-- unused: @COD_CENTRAL (the mix rows are the same whichever store's register deletes them)
+DELETE FROM [MIX_MODELO_LOJA]
+WHERE ((@ID_MIX IS NOT NULL AND [ID_MIX] = @ID_MIX)
+    OR (@ID_MIX IS NULL AND @COD_LOJA IS NOT NULL AND [Código Loja] = @COD_LOJA)
+    OR (@ID_MIX IS NULL AND @COD_LOJA IS NULL AND [CODIGO_MODELO] = @COD_MODELO))
+  AND (@GRUPO IS NULL OR [GRUPO] = @GRUPO)
+  AND (@SUBGRUPO IS NULL OR [SUBGRUPO] = @SUBGRUPO)
+  AND (@CODPRODUTO IS NULL OR [Código Produto] = @CODPRODUTO)
 GO
 CREATE PROCEDURE [MIX_MODELO_LOJA_Inserir]
-@Código_Loja int = NULL,
-@COD_LOJA varchar(255) = NULL,
-@ID_MIX varchar(255) = NULL,
-@GRUPO varchar(255) = NULL,
-@SUBGRUPO varchar(255) = NULL,
+@COD_CENTRAL int = NULL,
+@COD_LOJA int = NULL,
+@COD_MODELO varchar(50) = NULL,
+@ID_MIX int = NULL,
+@GRUPO varchar(100) = NULL,
+@SUBGRUPO varchar(100) = NULL,
 @CODPRODUTO float = NULL
 AS
-INSERT INTO [MIX_MODELO_LOJA] ([Código Loja], [Código Produto]) VALUES (@Código_Loja, @CODPRODUTO)
+DECLARE @Loja int, @Modelo varchar(50), @Mix int
+SET @Mix = @ID_MIX
+IF @Mix IS NOT NULL
+    SELECT TOP 1 @Loja = [Código Loja], @Modelo = [CODIGO_MODELO] FROM [MIX_MODELO_LOJA] WHERE [ID_MIX] = @Mix
+ELSE
+BEGIN
+    SET @Loja = @COD_LOJA
+    SET @Modelo = CASE WHEN @COD_LOJA IS NULL THEN @COD_MODELO END
+    SELECT TOP 1 @Mix = [ID_MIX] FROM [MIX_MODELO_LOJA]
+    WHERE [ID_MIX] IS NOT NULL AND ((@Loja IS NOT NULL AND [Código Loja] = @Loja) OR (@Loja IS NULL AND [CODIGO_MODELO] = @Modelo))
+    IF @Mix IS NULL AND @Loja IS NOT NULL SELECT @Mix = [ID_MIX] FROM [Lojas] WHERE [Código Loja] = @Loja
+    IF @Mix IS NULL SELECT @Mix = ISNULL(MAX([ID_MIX]), 0) + 1 FROM [MIX_MODELO_LOJA]
+END
+INSERT INTO [MIX_MODELO_LOJA] ([ID_MIX], [Código Loja], [CODIGO_MODELO], [GRUPO], [SUBGRUPO], [Código Produto], [DT_ULTIMA_ATUALIZACAO], [Marcar])
+SELECT @Mix, @Loja, @Modelo, e.[Grupo], e.[Subgrupo], e.[Código Produto], GETDATE(), 1
+FROM [Estoque] e
+WHERE e.[Loja] = @COD_CENTRAL
+  AND ((@GRUPO IS NOT NULL AND e.[Grupo] = @GRUPO)
+    OR (@SUBGRUPO IS NOT NULL AND e.[Subgrupo] = @SUBGRUPO)
+    OR (@CODPRODUTO IS NOT NULL AND e.[Código Produto] = @CODPRODUTO))
+  AND NOT EXISTS (SELECT 1 FROM [MIX_MODELO_LOJA] m WHERE m.[ID_MIX] = @Mix AND m.[Código Produto] = e.[Código Produto])
+IF @Loja IS NOT NULL UPDATE [Lojas] SET [ID_MIX] = @Mix WHERE [Código Loja] = @Loja
+SELECT @Mix AS [ID_MIX]
 GO
 CREATE PROCEDURE [MIX_MODELO_LOJA_Limpar]
-@Código_Loja int = NULL,
-@COD_LOJA varchar(255) = NULL,
-@COD_MODELO varchar(255) = NULL
+@COD_CENTRAL int = NULL,
+@COD_LOJA int = NULL,
+@COD_MODELO varchar(50) = NULL
 AS
-SELECT * FROM [MIX_MODELO_LOJA] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja) AND (@COD_MODELO IS NULL OR [CODIGO_MODELO] = @COD_MODELO)
+DECLARE @Mix int
+SELECT @Mix = [ID_MIX] FROM [Lojas] WHERE [Código Loja] = @COD_LOJA
+IF @Mix IS NULL SELECT TOP 1 @Mix = [ID_MIX] FROM [MIX_MODELO_LOJA] WHERE [Código Loja] = @COD_LOJA AND [ID_MIX] IS NOT NULL
+IF @Mix IS NULL SELECT @Mix = ISNULL(MAX([ID_MIX]), 0) + 1 FROM [MIX_MODELO_LOJA]
+DELETE FROM [MIX_MODELO_LOJA] WHERE [Código Loja] = @COD_LOJA
+INSERT INTO [MIX_MODELO_LOJA] ([ID_MIX], [Código Loja], [CODIGO_MODELO], [GRUPO], [SUBGRUPO], [Código Produto], [DT_ULTIMA_ATUALIZACAO], [Marcar])
+SELECT @Mix, @COD_LOJA, NULL, m.[GRUPO], m.[SUBGRUPO], m.[Código Produto], GETDATE(), 1
+FROM [MIX_MODELO_LOJA] m
+WHERE m.[CODIGO_MODELO] = @COD_MODELO AND m.[Código Loja] IS NULL
+  AND EXISTS (SELECT 1 FROM [Estoque] e WHERE e.[Loja] = @COD_CENTRAL AND e.[Código Produto] = m.[Código Produto])
+UPDATE [Lojas] SET [ID_MIX] = @Mix WHERE [Código Loja] = @COD_LOJA
 GO
 CREATE PROCEDURE [MIX_MODELO_LOJA_Listar]
-@Código_Loja int = NULL,
-@COD_LOJA varchar(255) = NULL
+@COD_CENTRAL int = NULL,
+@COD_LOJA int = NULL,
+@COD_MODELO varchar(50) = NULL
 AS
-SELECT * FROM [MIX_MODELO_LOJA] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT m.[ID_MIX], m.[GRUPO], m.[SUBGRUPO], m.[Código Produto], e.[Nome Produto], e.[Preço Venda], e.[Unidade]
+FROM [MIX_MODELO_LOJA] m
+LEFT JOIN [Estoque] e ON e.[Código Produto] = m.[Código Produto] AND e.[Loja] = @COD_CENTRAL
+WHERE (@COD_LOJA IS NOT NULL AND m.[Código Loja] = @COD_LOJA)
+   OR (@COD_LOJA IS NULL AND m.[CODIGO_MODELO] = @COD_MODELO AND m.[Código Loja] IS NULL)
+ORDER BY m.[GRUPO], m.[SUBGRUPO], e.[Nome Produto]
 GO
 CREATE PROCEDURE [MIX_MODELO_LOJA_Replicar]
-@Código_Loja int = NULL,
-@COD_LOJA varchar(255) = NULL,
-@COD_LOJA_REPLICADA varchar(255) = NULL
+@COD_CENTRAL int = NULL,
+@COD_LOJA int = NULL,
+@COD_LOJA_REPLICADA int = NULL
 AS
-SELECT * FROM [MIX_MODELO_LOJA] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+DECLARE @Mix int
+SELECT @Mix = [ID_MIX] FROM [Lojas] WHERE [Código Loja] = @COD_LOJA
+IF @Mix IS NULL SELECT TOP 1 @Mix = [ID_MIX] FROM [MIX_MODELO_LOJA] WHERE [Código Loja] = @COD_LOJA AND [ID_MIX] IS NOT NULL
+IF @Mix IS NULL SELECT @Mix = ISNULL(MAX([ID_MIX]), 0) + 1 FROM [MIX_MODELO_LOJA]
+DELETE FROM [MIX_MODELO_LOJA] WHERE [Código Loja] = @COD_LOJA
+INSERT INTO [MIX_MODELO_LOJA] ([ID_MIX], [Código Loja], [CODIGO_MODELO], [GRUPO], [SUBGRUPO], [Código Produto], [DT_ULTIMA_ATUALIZACAO], [Marcar])
+SELECT @Mix, @COD_LOJA, NULL, m.[GRUPO], m.[SUBGRUPO], m.[Código Produto], GETDATE(), 1
+FROM [MIX_MODELO_LOJA] m
+WHERE m.[Código Loja] = @COD_LOJA_REPLICADA
+  AND EXISTS (SELECT 1 FROM [Estoque] e WHERE e.[Loja] = @COD_CENTRAL AND e.[Código Produto] = m.[Código Produto])
+UPDATE [Lojas] SET [ID_MIX] = @Mix WHERE [Código Loja] = @COD_LOJA
 GO
 CREATE PROCEDURE [Modelo_Loja_Carrega_Grade]
 AS
@@ -11843,21 +12707,30 @@ CREATE PROCEDURE [Modelo_Loja_Filtra_Grade]
 @BuscaRapida varchar(255) = NULL
 AS
 SELECT * FROM [Modelo_Loja]
+WHERE (@Pesquisa = 'Modelo da Loja' AND [MODELOLOJA] LIKE @BuscaRapida)
+   OR (@Pesquisa = 'Descrição' AND [Descricao] LIKE @BuscaRapida)
+ORDER BY [MODELOLOJA]
 GO
 CREATE PROCEDURE [Modelo_Loja_Insert]
-@Nome varchar(255) = NULL,
+@Nome varchar(50) = NULL,
 @Desc varchar(255) = NULL,
-@Operador varchar(255) = NULL
+@Operador varchar(100) = NULL
 AS
-INSERT INTO [Modelo_Loja] ([Operador]) VALUES (@Operador)
+DECLARE @Codigo int
+SELECT @Codigo = ISNULL(MAX([Codigo]), 0) + 1 FROM [Modelo_Loja]
+INSERT INTO [Modelo_Loja] ([Id_ModeloLoja], [Codigo], [MODELOLOJA], [Descricao], [Operador], [DT_ATUALIZACAO])
+VALUES (CONVERT(varchar(50), @Codigo), @Codigo, @Nome, @Desc, @Operador, GETDATE())
 GO
 CREATE PROCEDURE [Modelo_Loja_Seleciona_Modelo]
+@Codigo varchar(50) = NULL
 AS
-SELECT * FROM [Modelo_Loja]
+-- the stores that use the model (its deletion is refused while any does)
+SELECT [Código Loja], [Nome Loja] FROM [Lojas] WHERE [ID_MODELOLOJA] = @Codigo
 GO
 CREATE PROCEDURE [Modelo_Loja_Seleciona_NOME]
+@Nome varchar(50) = NULL
 AS
-SELECT * FROM [Modelo_Loja]
+SELECT * FROM [Modelo_Loja] WHERE [MODELOLOJA] = @Nome
 GO
 CREATE PROCEDURE [Modelo_Loja_Seleciona_Registro]
 @Codigo int = NULL
@@ -11870,22 +12743,24 @@ SELECT * FROM [Modelo_Loja]
 GO
 CREATE PROCEDURE [Modelo_Loja_Update]
 @Codigo int = NULL,
-@Nome varchar(255) = NULL,
+@Nome varchar(50) = NULL,
 @Desc varchar(255) = NULL,
-@Operador varchar(255) = NULL
+@Operador varchar(100) = NULL
 AS
-UPDATE [Modelo_Loja] SET [Operador] = @Operador WHERE [Codigo] = @Codigo
+UPDATE [Modelo_Loja] SET [MODELOLOJA] = @Nome, [Descricao] = @Desc, [Operador] = @Operador, [DT_ATUALIZACAO] = GETDATE() WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Modo_Preparo_Insert]
-@CodigoComposto decimal(18,4) = NULL,
-@Loja int = NULL
+@CodigoComposto float = NULL,
+@Loja int = NULL,
+@Modo_Preparo varchar(max) = NULL
 AS
-INSERT INTO [Modo Preparo] ([Loja]) VALUES (@Loja)
+INSERT INTO [Modo Preparo] ([Código Produto], [Loja], [Modo Preparo]) VALUES (@CodigoComposto, @Loja, @Modo_Preparo)
 GO
 CREATE PROCEDURE [Modo_Preparo_Select]
-@Codigo decimal(18,4) = NULL
+@Codigo float = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Modo Preparo]
+SELECT [Modo Preparo], [Código Produto], [Loja] FROM [Modo Preparo] WHERE [Código Produto] = @Codigo AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Monitor_Numero_ID]
 AS
@@ -12015,11 +12890,11 @@ AS
 DELETE FROM [Movimentação] WHERE ([MESA] = @MESA OR @MESA = 0) AND [Terminal] = @Terminal AND ([Encerrado] = 0 OR [Encerrado] IS NULL)
 GO
 CREATE PROCEDURE [Movimentacao_Desencerra_Pedido]
-@p1 decimal(18,4) = NULL,
+@Mesa int = NULL,
 @Terminal int = NULL,
 @Impresso bit = NULL
 AS
-SELECT * FROM [Movimentação]
+UPDATE [Movimentação] SET [Encerrado] = 0, [Terminal] = @Terminal, [Impresso] = @Impresso WHERE [MESA] = @Mesa AND [Encerrado] = 1
 GO
 CREATE PROCEDURE [Movimentacao_Seleciona_Agrupada_Principal]
 @Mesa int = NULL
@@ -12027,10 +12902,14 @@ AS
 SELECT [Mesa Principal] FROM [Mesas Agrupadas] WHERE [Mesa Agrupada] = @Mesa
 GO
 CREATE PROCEDURE [Movimentacao_Seleciona_Cancela_F8_ECFR]
-@arzMesa decimal(18,4) = NULL,
-@p2 varchar(255) = NULL
+@Mesa int = NULL,
+@Contador_Inteiros int = NULL,
+@Encerrado bit = NULL
 AS
-SELECT * FROM [Movimentação]
+SELECT [Código Produto], [Quantidade], [Preço], [Nome Produto], [Contador Inteiros], [Contador Unico]
+FROM [Movimentação]
+WHERE [MESA] = @Mesa AND ISNULL([Contador Inteiros], 0) > ISNULL(@Contador_Inteiros, 0) AND ISNULL([Encerrado], 0) = ISNULL(@Encerrado, 0) AND ISNULL([ItemCancelado], 0) = 0
+ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [Movimentacao_Seleciona_Maximo_Contador_Inteiros]
 @Mesa int = NULL
@@ -12038,9 +12917,12 @@ AS
 SELECT ISNULL(MAX([Contador Inteiros]), 0) AS [Contador] FROM [Movimentação] WHERE [MESA] = @Mesa
 GO
 CREATE PROCEDURE [Movimentacao_Tem_Movimento]
-@p1 decimal(18,4) = NULL
+@Mesa int = NULL,
+@Encerrado bit = NULL
 AS
-SELECT * FROM [Movimentação]
+SELECT COUNT(*) AS [Contador], MAX([Numero Sequencia]) AS [Numero Sequencia]
+FROM [Movimentação]
+WHERE [MESA] = @Mesa AND ISNULL([Encerrado], 0) = ISNULL(@Encerrado, 0)
 GO
 CREATE PROCEDURE [MovimentaçãoEncerraPedido]
 @Mesa_1 int = NULL,
@@ -12051,23 +12933,32 @@ GO
 CREATE PROCEDURE [MovimentaçãoEntregarMesa]
 @MESA int = NULL,
 @Terminal int = NULL,
-@MesaEntrega decimal(18,4) = NULL
+@MesaEntrega int = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
+UPDATE [Movimentação] SET [Mesa Antes Tranferencia] = [MESA], [MESA] = @MesaEntrega, [Terminal] = @Terminal WHERE [MESA] = @MESA
 GO
 CREATE PROCEDURE [MovimentaçãoProdutosFiscal_Select_GECF]
-@NSU_GECF decimal(18,4) = NULL,
-@ordenacaoProdutos decimal(18,4) = NULL,
+@NSU_GECF varchar(100) = NULL,
+@ordenacaoProdutos int = NULL,
 @loja int = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@loja IS NULL OR [loja] = @loja)
+-- a G-ECF sale's items carry its NSU as their order number
+SELECT * FROM [Movimentação]
+WHERE [numPedido] = @NSU_GECF AND (@loja IS NULL OR [loja] = @loja) AND ISNULL([ItemCancelado], 0) = 0
+ORDER BY CASE @ordenacaoProdutos WHEN 2 THEN [Código Produto] ELSE 0 END,
+         CASE @ordenacaoProdutos WHEN 3 THEN [Nome Produto] ELSE '' END,
+         [Contador Unico]
 GO
 CREATE PROCEDURE [MovimentaçãoProdutosFiscal_Select_Mesa]
 @MESA int = NULL,
-@p2 decimal(18,4) = NULL,
-@ClassesSelleRioNet varchar(255) = NULL
+@ordenacaoProdutos int = NULL,
+@loja int = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
+SELECT * FROM [Movimentação]
+WHERE [MESA] = @MESA AND (@loja IS NULL OR [loja] = @loja) AND ISNULL([ItemCancelado], 0) = 0
+ORDER BY CASE @ordenacaoProdutos WHEN 2 THEN [Código Produto] ELSE 0 END,
+         CASE @ordenacaoProdutos WHEN 3 THEN [Nome Produto] ELSE '' END,
+         [Contador Unico]
 GO
 CREATE PROCEDURE [MovimentaçãoSelecionaProdutoComandaX64]
 @MESA int = NULL
@@ -12075,11 +12966,15 @@ AS
 SELECT * FROM [Movimentação] WHERE (@MESA IS NULL OR [MESA] = @MESA)
 GO
 CREATE PROCEDURE [MovimentaçãoSelecionaProdutoLista]
-@Auxiliar decimal(18,4) = NULL,
-@p2 decimal(18,4) = NULL,
+@Mesa int = NULL,
+@Encerrado int = NULL,
 @loja int = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@loja IS NULL OR [loja] = @loja)
+-- @Encerrado: 1 the items already closed, 0 those still open, any other value all of them
+SELECT * FROM [Movimentação]
+WHERE [MESA] = @Mesa AND (@loja IS NULL OR [loja] = @loja)
+  AND (@Encerrado NOT IN (0, 1) OR ISNULL([Encerrado], 0) = @Encerrado)
+ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [MovimentaçãoSelecionaTudoMesa]
 @MESA int = NULL
@@ -12093,34 +12988,60 @@ UPDATE [Lojas] SET [Num_NFe_Atual] = ISNULL(CAST([Num_NFe_Atual] AS int), 0) + 1
 SELECT CAST([Num_NFe_Atual] AS int) AS [NUM_NFE_ATUAL] FROM [Lojas] WHERE [Código Loja] = @Loja
 GO
 CREATE PROCEDURE [NFe_InserirClienteZero]
-@Nome_Cliente varchar(255) = NULL
+@Nome_Cliente varchar(100) = NULL,
+@Logradouro varchar(255) = NULL,
+@Bairro varchar(100) = NULL,
+@Cidade varchar(100) = NULL,
+@UF varchar(2) = NULL,
+@CEP varchar(10) = NULL,
+@DDD varchar(100) = NULL,
+@Telefone varchar(20) = NULL,
+@Fax varchar(20) = NULL,
+@Email varchar(255) = NULL,
+@Loja int = NULL,
+@CNPJ varchar(20) = NULL,
+@Inscricao_Estadual varchar(20) = NULL,
+@Numero int = NULL,
+@IBGE_Municipio decimal(18,4) = NULL,
+@IBGE_UF varchar(2) = NULL
 AS
-SELECT * FROM [NFe]
+DECLARE @Juridica int
+SET @Juridica = CASE WHEN LEN(REPLACE(REPLACE(REPLACE(ISNULL(@CNPJ, ''), '.', ''), '-', ''), '/', '')) > 11 THEN 1 ELSE 0 END
+DELETE FROM [Clientes] WHERE [Código Cliente] = 0 AND [Loja] = @Loja
+INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Endereço], [Logradouro], [Bairro], [Cidade], [Estado], [UF], [CEP], [DDD], [Telefone], [Fax], [e-mail], [CNPJ], [CGC], [CPF], [Tipo_Pessoa], [Inscrição Estadual], [Numero], [IBGE Municipio], [IBGE UF])
+VALUES (0, @Loja, @Nome_Cliente, @Logradouro, @Logradouro, @Bairro, @Cidade, @UF, @UF, @CEP, @DDD, @Telefone, @Fax, @Email, @CNPJ,
+        CASE WHEN @Juridica = 1 THEN @CNPJ END, CASE WHEN @Juridica = 0 THEN @CNPJ END, @Juridica, @Inscricao_Estadual, @Numero, @IBGE_Municipio, @IBGE_UF)
+SELECT * FROM [Clientes] WHERE [Código Cliente] = 0 AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [NFe_LISTAR_ITENS_PAGAMENTO]
 AS
 SELECT * FROM [NFe]
 GO
 CREATE PROCEDURE [NFE_ObterCuponsParaReferenciar]
-@DataInicial varchar(255) = NULL,
-@DataFinal varchar(255) = NULL,
+@DataInicial datetime = NULL,
+@DataFinal datetime = NULL,
 @CodigoCliente int = NULL,
 @COO int = NULL,
-@CpfCnpj varchar(255) = NULL
+@CpfCnpj varchar(20) = NULL
 AS
-SELECT * FROM [NFe] WHERE (@CodigoCliente IS NULL OR [Código Cliente] = @CodigoCliente) AND [Data Movimento ECF] BETWEEN @DataInicial AND @DataFinal
+SELECT * FROM [NFe]
+WHERE (@CodigoCliente IS NULL OR [Código Cliente] = @CodigoCliente)
+  AND (@DataInicial IS NULL OR [Data Movimento ECF] >= @DataInicial)
+  AND (@DataFinal IS NULL OR [Data Movimento ECF] <= @DataFinal)
+  AND (@COO IS NULL OR [COO] = @COO)
+  AND (@CpfCnpj IS NULL OR [CPF] = @CpfCnpj OR [CNPJ] = @CpfCnpj)
 GO
 CREATE PROCEDURE [NFE_ObterItensCompletosCuponsParaReferenciar]
-@NumeroCupom varchar(255) = NULL,
+@NumeroCupom int = NULL,
 @DataMovimento datetime = NULL
 AS
-SELECT * FROM [NFe]
+SELECT * FROM [NFe] WHERE [COO] = @NumeroCupom AND CONVERT(date, [Data Movimento ECF]) = CONVERT(date, @DataMovimento)
 GO
 CREATE PROCEDURE [NFE_ObterItensCuponsParaReferenciar]
-@NumeroCupom varchar(255) = NULL,
+@NumeroCupom int = NULL,
 @DataMovimento datetime = NULL
 AS
-SELECT * FROM [NFe]
+SELECT * FROM [NFe] WHERE [COO] = @NumeroCupom AND CONVERT(date, [Data Movimento ECF]) = CONVERT(date, @DataMovimento)
 GO
 CREATE PROCEDURE [NFe_Referenciada_Insert]
 @numeroNfeOriginal bigint = NULL,
@@ -12335,9 +13256,9 @@ FROM [ORCAMENTO] WHERE [ID_ORCAMENTO] = @NumeroOrcamento AND [Código Loja] = @L
 GO
 CREATE PROCEDURE [P_AtualizarDadosProduto]
 @codigoProduto float = NULL,
-@codigoNCM varchar(255) = NULL
+@codigoNCM varchar(20) = NULL
 AS
-SELECT * FROM [Produto] WHERE (@codigoProduto IS NULL OR [Código Produto] = @codigoProduto)
+UPDATE [Estoque] SET [COD_NCM] = @codigoNCM WHERE [Código Produto] = @codigoProduto
 GO
 CREATE PROCEDURE [P_Inserir_EcfLogLocal]
 @AcrescimoSubtotal decimal(18,4) = NULL,
@@ -12439,107 +13360,175 @@ WHERE [Loja] = @Loja AND (ISNULL(@CodigoTicket, '') = '' OR [Código Ticket] = @
 ORDER BY [Nome Ticket]
 GO
 CREATE PROCEDURE [Pedido_Compra_Busca_NF]
-@NUMERO_NF int = NULL,
-@SerieNF varchar(255) = NULL,
-@FornNF varchar(255) = NULL,
-@Pedido decimal(18,4) = NULL
+@NF varchar(100) = NULL,
+@SerieNF varchar(100) = NULL,
+@FornNF varchar(100) = NULL,
+@Pedido int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@NUMERO_NF IS NULL OR [NUMERO_NF] = @NUMERO_NF)
+SELECT TOP 1 [Loja], [Nº Pedido] FROM [Pedidos Compras Entregues]
+WHERE [NF] = @NF AND [Serie NF] = @SerieNF
+  AND ([Fornecedor] = @FornNF OR [CGC Fornecedor] = @FornNF OR CONVERT(varchar(100), [Código Fonrnecedor]) = @FornNF)
+  AND ISNULL([Nº Pedido], 0) <> ISNULL(@Pedido, 0) AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Pedido_Compra_Edita]
-@Pedido decimal(18,4) = NULL,
+@Pedido int = NULL,
 @Loja int = NULL,
 @Entrega datetime = NULL,
-@Fornecedor varchar(255) = NULL,
-@NUMERO_NF int = NULL,
+@Fornecedor varchar(100) = NULL,
+@NF varchar(100) = NULL,
 @Emissao datetime = NULL,
-@codFornecedor decimal(18,4) = NULL,
-@FornCNPJ varchar(255) = NULL,
-@FornIE varchar(255) = NULL,
-@FornUF varchar(255) = NULL,
-@p11 varchar(255) = NULL,
-@p12 varchar(255) = NULL,
-@p13 varchar(255) = NULL,
-@ModeloNF varchar(255) = NULL,
-@SerieNF varchar(255) = NULL,
+@codFornecedor int = NULL,
+@FornCNPJ varchar(100) = NULL,
+@FornIE varchar(20) = NULL,
+@FornUF varchar(50) = NULL,
+@ModeloNF varchar(100) = NULL,
+@SerieNF varchar(100) = NULL,
 @Frete decimal(18,4) = NULL,
-@Transportadora varchar(255) = NULL,
-@TranspCNPJ varchar(255) = NULL,
-@TranspUF varchar(255) = NULL,
-@Placa varchar(255) = NULL,
-@ModeloNF2 varchar(255) = NULL
+@Transportadora varchar(100) = NULL,
+@TranspCNPJ varchar(20) = NULL,
+@TranspUF varchar(2) = NULL,
+@Placa varchar(100) = NULL,
+@ModeloNFInformado varchar(100) = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@NUMERO_NF IS NULL OR [NUMERO_NF] = @NUMERO_NF) AND [Data Movimento ECF] BETWEEN @Entrega AND @Emissao
+-- unused: @ModeloNFInformado (the entry keeps the fiscal model code, @ModeloNF, that the caller derives from it)
+UPDATE [Pedidos Compras Entregues] SET [Data Entrega] = @Entrega, [Fornecedor] = @Fornecedor, [NF] = @NF, [Data Emissão] = @Emissao,
+  [Código Fonrnecedor] = @codFornecedor, [CGC Fornecedor] = @FornCNPJ, [Inscrição Estadual] = @FornIE, [Estado] = @FornUF,
+  [Modelo NF] = @ModeloNF, [Serie NF] = @SerieNF, [Frete por Conta] = @Frete, [Transportadora] = @Transportadora,
+  [CGC Transportadora] = @TranspCNPJ, [Estado Transportadora] = @TranspUF, [Placa Veiculo] = @Placa
+WHERE [Nº Pedido] = @Pedido AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [PEDIDO_EXCLUIR_ITEM]
-@Código int = NULL,
-@Loja int = NULL,
-@LinhaSelecionada decimal(18,4) = NULL,
-@LinhaSelecionada2 decimal(18,4) = NULL,
-@LinhaSelecionada3 decimal(18,4) = NULL,
-@Config_Vendas_Baixar_Estoque_OnLine bit = NULL,
-@LinhaSelecionada4 varchar(255) = NULL
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@SEQ_ITEM_PEDIDO int = NULL,
+@ID_PRODUTO float = NULL,
+@QUANTIDADE decimal(18,4) = NULL,
+@Baixar_Estoque_OnLine bit = NULL,
+@ESTOQUE_ONLINE bit = NULL
 AS
-DELETE FROM [pedido] WHERE [Código] = @Código AND [Loja] = @Loja
+UPDATE [pedido_item] SET [STATUS] = 1, [DT_ATUALIZACAO] = GETDATE()
+WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] = @SEQ_ITEM_PEDIDO AND [ID_PRODUTO] = @ID_PRODUTO
+IF @Baixar_Estoque_OnLine = 1 AND @ESTOQUE_ONLINE = 1
+    UPDATE [Estoque] SET [Quantidade Estoque] = ISNULL([Quantidade Estoque], 0) + @QUANTIDADE WHERE [Código Produto] = @ID_PRODUTO AND [Loja] = @ID_LOJA
+SELECT @SEQ_ITEM_PEDIDO AS [SEQ_ITEM_PEDIDO]
 GO
 CREATE PROCEDURE [PEDIDO_HISTORICO_Listar]
-@Código int = NULL,
-@Código_Loja int = NULL
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+-- the order's status change: from which status to which, when and by whom
+SELECT [ID_PEDIDO], [ID_LOJA], [STATUS_INICIAL], [STATUS_FINAL], [DT_ALTERACAO], [OPERADOR], [GuidVenda]
+FROM [pedido]
+WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL
+  AND [STATUS_FINAL] IS NOT NULL
 GO
 CREATE PROCEDURE [PEDIDO_INSERT]
-@Loja int = NULL,
-@Código_Cliente int = NULL,
-@PedidoAtual varchar(255) = NULL,
-@p4 decimal(18,4) = NULL,
-@p5 decimal(18,4) = NULL,
-@datatemp varchar(255) = NULL
+@ID_LOJA int = NULL,
+@ID_CLIENTE int = NULL,
+@STATUS int = NULL,
+@ID_ORCAMENTO int = NULL,
+@ID_PEDIDO_ORIGEM int = NULL,
+@DT_ENTREGA datetime = NULL,
+@ENT_CEP varchar(10) = NULL,
+@ENT_LOGRADOURO varchar(100) = NULL,
+@ENT_BAIRRO varchar(100) = NULL,
+@ENT_NUMERO varchar(100) = NULL,
+@ENT_COMPLEMENTO varchar(255) = NULL,
+@ENT_CIDADE varchar(100) = NULL,
+@ENT_UF varchar(100) = NULL,
+@OBSERVACAO varchar(255) = NULL,
+@DT_RETORNO_PREVISTO datetime = NULL,
+@OPERADOR varchar(100) = NULL,
+@FLG_RETIRADA int = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [pedido] ([Loja], [Código Cliente]) VALUES (@Loja, @Código_Cliente)
+DECLARE @ID_PEDIDO int
+SELECT @ID_PEDIDO = ISNULL(MAX([ID_PEDIDO]), 0) + 1 FROM [pedido] WHERE [ID_LOJA] = @ID_LOJA
+INSERT INTO [pedido] ([ID_PEDIDO], [ID_LOJA], [Loja], [Código Loja], [ID_CLIENTE], [Código Cliente], [NM_CLIENTE], [DOCUMENTO_CLIENTE],
+  [DDD_TELEFONE_CLIENTE], [TELEFONE_CLIENTE], [DDD_CELULAR], [TELEFONE_CELULAR], [DDD_COMERCIAL], [TELEFONE_COMERCIAL],
+  [STATUS], [STATUS_FINAL], [ID_ORCAMENTO], [ID_PEDIDO_ORIGEM], [DT_ENTREGA], [ENT_CEP], [ENT_LOGRADOURO], [ENT_BAIRRO], [ENT_NUMERO],
+  [ENT_COMPLEMENTO], [ENT_CIDADE], [ENT_UF], [OBSERVACAO], [DT_RETORNO_PREVISTO], [OPERADOR], [FLG_RETIRADA], [GuidVenda],
+  [TOTAL_MERCADORIAS], [Subtotal], [DESPESA_SERVICO], [Desconto], [TOTAL], [FATURA_DATA_ATUAL], [FLG_ECF], [DT_CRIACAO], [DT_ATUALIZACAO], [DT_ALTERACAO])
+SELECT @ID_PEDIDO, @ID_LOJA, @ID_LOJA, @ID_LOJA, @ID_CLIENTE, @ID_CLIENTE, c.[Nome Cliente], ISNULL(c.[CPF], c.[CGC]),
+  c.[DDD], c.[Telefone], c.[DDD_Celular], c.[Telefone_Celular], c.[DDD_Comercial], c.[Telefone_comercial],
+  @STATUS, @STATUS, @ID_ORCAMENTO, @ID_PEDIDO_ORIGEM, @DT_ENTREGA, @ENT_CEP, @ENT_LOGRADOURO, @ENT_BAIRRO, @ENT_NUMERO,
+  @ENT_COMPLEMENTO, @ENT_CIDADE, @ENT_UF, @OBSERVACAO, @DT_RETORNO_PREVISTO, @OPERADOR, CASE WHEN ISNULL(@FLG_RETIRADA, 0) <> 0 THEN 1 ELSE 0 END, @GuidVenda,
+  0, 0, 0, 0, 0, 0, 0, GETDATE(), GETDATE(), GETDATE()
+FROM (SELECT 1 AS [um]) u LEFT JOIN [Clientes] c ON c.[Código Cliente] = @ID_CLIENTE AND c.[Loja] = @ID_LOJA
+SELECT @ID_PEDIDO AS [ID_PEDIDO]
 GO
 CREATE PROCEDURE [PEDIDO_ITEM_ESTOQUE]
-@numeroFechamento decimal(18,4) = NULL,
+@NumeroFechamento int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [pedido_item] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+UPDATE [pedido_item] SET [BAIXOU_ESTOQUE] = 1, [Nº Fechamento] = @NumeroFechamento
+WHERE [ID_LOJA] = @Loja AND ISNULL([BAIXOU_ESTOQUE], 0) = 0 AND ISNULL([STATUS], 0) = 0
+  AND [ID_PEDIDO] IN (SELECT p.[ID_PEDIDO] FROM [pedido] p WHERE p.[ID_LOJA] = @Loja AND p.[Nº Fechamento] = @NumeroFechamento)
 GO
 CREATE PROCEDURE [PEDIDO_ITEM_INSERT]
-@Código int = NULL,
-@PedidoAtual decimal(18,4) = NULL,
-@Código_Produto float = NULL,
-@ItemAtual decimal(18,4) = NULL,
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@ID_PRODUTO float = NULL,
+@QUANTIDADE decimal(18,4) = NULL,
 @DESCONTO_ITEM decimal(18,4) = NULL,
 @DescontoSocioTorcedor decimal(18,4) = NULL,
-@OPERADOR varchar(255) = NULL,
-@ItemAtual2 decimal(18,4) = NULL,
-@Config_Vendas_Baixar_Estoque_OnLine bit = NULL,
-@BaixaEstoqueOnLine bit = NULL,
-@ItemAtual3 varchar(255) = NULL,
-@PedidoAtual2 varchar(255) = NULL
+@OPERADOR varchar(100) = NULL,
+@ID_TIPO_NOTA int = NULL,
+@Baixar_Estoque_OnLine bit = NULL,
+@ESTOQUE_ONLINE bit = NULL,
+@GuidNfe varchar(50) = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [pedido_item] ([Código], [Código Produto], [DESCONTO_ITEM], [DescontoSocioTorcedor], [OPERADOR]) VALUES (@Código, @Código_Produto, @DESCONTO_ITEM, @DescontoSocioTorcedor, @OPERADOR)
+DECLARE @SEQ int, @Baixa bit
+SELECT @SEQ = ISNULL(MAX([SEQ_ITEM_PEDIDO]), 0) + 1 FROM [pedido_item] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA
+SET @Baixa = CASE WHEN @Baixar_Estoque_OnLine = 1 AND @ESTOQUE_ONLINE = 1 THEN 1 ELSE 0 END
+INSERT INTO [pedido_item] ([ID_PEDIDO], [ID_LOJA], [Loja], [Código Loja], [SEQ_ITEM_PEDIDO], [ID_PRODUTO], [Código Produto], [ID_PRODUTO_IMPRESSAO], [NM_PRODUTO], [nome produto],
+  [Quantidade], [PRECO], [DESCONTO_ITEM], [DESCONTO_PEDIDO], [DescontoSocioTorcedor], [SUBTOTAL], [TOTAL], [ID_TIPO_NOTA], [STATUS],
+  [PERMITE_NUMIDENTIFICACAO], [BAIXOU_ESTOQUE], [ESTOQUE ONLINE], [OPERADOR], [GuidNfe], [GuidVenda], [DT_CRIACAO], [DT_ATUALIZACAO])
+SELECT @ID_PEDIDO, @ID_LOJA, @ID_LOJA, @ID_LOJA, @SEQ, @ID_PRODUTO, @ID_PRODUTO, @ID_PRODUTO, e.[Nome Produto], e.[Nome Produto],
+  @QUANTIDADE, ISNULL(e.[Preço Venda], 0), ISNULL(@DESCONTO_ITEM, 0), 0, ISNULL(@DescontoSocioTorcedor, 0),
+  @QUANTIDADE * ISNULL(e.[Preço Venda], 0), @QUANTIDADE * ISNULL(e.[Preço Venda], 0) - ISNULL(@DESCONTO_ITEM, 0) - ISNULL(@DescontoSocioTorcedor, 0),
+  @ID_TIPO_NOTA, 0, ISNULL(e.[PERMITE_NUMIDENTIFICACAO], 0), @Baixa, ISNULL(@ESTOQUE_ONLINE, 0), @OPERADOR, @GuidNfe, @GuidVenda, GETDATE(), GETDATE()
+FROM (SELECT 1 AS [um]) u LEFT JOIN [Estoque] e ON e.[Código Produto] = @ID_PRODUTO AND e.[Loja] = @ID_LOJA
+IF @Baixa = 1
+    UPDATE [Estoque] SET [Quantidade Estoque] = ISNULL([Quantidade Estoque], 0) - @QUANTIDADE WHERE [Código Produto] = @ID_PRODUTO AND [Loja] = @ID_LOJA
+SELECT @SEQ AS [SEQ_ITEM_PEDIDO]
 GO
 CREATE PROCEDURE [PEDIDO_ITEM_Listar]
-@Código int = NULL,
-@Código_Loja int = NULL,
-@SERVICO varchar(255) = NULL,
-@IDENTIFICADORES varchar(255) = NULL
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@SERVICO bit = 0,
+@IDENTIFICADORES bit = 0
 AS
-SELECT * FROM [pedido_item] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT i.* FROM [pedido_item] i
+LEFT JOIN [Estoque] e ON e.[Código Produto] = i.[ID_PRODUTO] AND e.[Loja] = i.[ID_LOJA]
+WHERE i.[ID_PEDIDO] = @ID_PEDIDO AND i.[ID_LOJA] = @ID_LOJA
+  AND (ISNULL(@SERVICO, 0) = 0 OR e.[TIPO_ITEM] = '09')
+  AND (ISNULL(@IDENTIFICADORES, 0) = 0 OR ISNULL(i.[PERMITE_NUMIDENTIFICACAO], 0) = 1)
+ORDER BY i.[SEQ_ITEM_PEDIDO]
 GO
 CREATE PROCEDURE [PEDIDO_Listar]
-@Código int = NULL,
-@codigoPedido varchar(255) = NULL,
-@Código_Loja int = NULL
+@ID_PEDIDO int = NULL,
+@ID_DAV int = NULL,
+@ID_LOJA int = NULL,
+@NR_CUPOM int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+-- an order's header by its number or its DAV in the store, or the order a receipt (@NR_CUPOM) was issued for
+SELECT * FROM [pedido]
+WHERE [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL
+  AND ((@NR_CUPOM IS NOT NULL AND [Nº Cupom] = @NR_CUPOM AND (@ID_LOJA IS NULL OR [ID_LOJA] = @ID_LOJA))
+    OR (@NR_CUPOM IS NULL AND [ID_LOJA] = @ID_LOJA
+        AND ((@ID_PEDIDO IS NOT NULL AND [ID_PEDIDO] = @ID_PEDIDO) OR (@ID_PEDIDO IS NULL AND [ID_DAV] = @ID_DAV))))
 GO
 CREATE PROCEDURE [PEDIDO_LISTAR_ITENS_BAIXA_ESTOQUE]
-@p1 varchar(255) = NULL,
-@NumeroFechamento varchar(255) = NULL
+@Loja int = NULL,
+@NumeroFechamento int = NULL
 AS
-SELECT * FROM [pedido]
+SELECT i.[ID_PEDIDO], i.[SEQ_ITEM_PEDIDO], i.[Código Produto], i.[Quantidade], i.[Nº Terminal], i.[Local Impressão]
+FROM [pedido_item] i
+INNER JOIN [pedido] p ON p.[ID_PEDIDO] = i.[ID_PEDIDO] AND p.[ID_LOJA] = i.[ID_LOJA]
+WHERE i.[ID_LOJA] = @Loja AND p.[Nº Fechamento] = @NumeroFechamento
+  AND ISNULL(i.[BAIXOU_ESTOQUE], 0) = 0 AND ISNULL(i.[STATUS], 0) = 0
 GO
 CREATE PROCEDURE [PEDIDO_LISTAR_ITENS_PAGAMENTO]
 @Mesa int = NULL
@@ -12547,22 +13536,22 @@ AS
 SELECT * FROM [pedido] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa)
 GO
 CREATE PROCEDURE [PEDIDO_NF_Inserir]
-@CodigoPedido varchar(255) = NULL,
+@ID_PEDIDO int = NULL,
 @Código_Loja int = NULL,
 @NUMERO_NF int = NULL,
 @ID_TIPO_NOTA int = NULL,
-@OPERADOR varchar(255) = NULL,
-@GuidNfe varchar(255) = NULL,
-@null varchar(255) = NULL,
-@GuidVenda varchar(255) = NULL
+@OPERADOR varchar(100) = NULL,
+@GuidNfe varchar(50) = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [pedido_nf] ([Código Loja], [NUMERO_NF], [ID_TIPO_NOTA], [OPERADOR], [GuidNfe], [GuidVenda]) VALUES (@Código_Loja, @NUMERO_NF, @ID_TIPO_NOTA, @OPERADOR, @GuidNfe, @GuidVenda)
+INSERT INTO [pedido_nf] ([ID_PEDIDO], [Código Loja], [NUMERO_NF], [ID_TIPO_NOTA], [OPERADOR], [GuidNfe], [GuidVenda], [DT_ATUALIZACAO])
+VALUES (@ID_PEDIDO, @Código_Loja, @NUMERO_NF, @ID_TIPO_NOTA, @OPERADOR, @GuidNfe, @GuidVenda, GETDATE())
 GO
 CREATE PROCEDURE [PEDIDO_NF_Listar]
-@codigoPedido varchar(255) = NULL,
-@Código_Loja int = NULL
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL
 AS
-SELECT * FROM [pedido_nf] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT * FROM [pedido_nf] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [Código Loja] = @ID_LOJA
 GO
 CREATE PROCEDURE [PEDIDO_NUMIDENT_Existe]
 @ID_IDENT int = NULL
@@ -12570,20 +13559,27 @@ AS
 SELECT * FROM [pedido] WHERE (@ID_IDENT IS NULL OR [ID_IDENT] = @ID_IDENT)
 GO
 CREATE PROCEDURE [PEDIDO_PAGAMENTO_Inserir]
-@Código int = NULL,
-@Código_Loja int = NULL,
-@Forma_Pagamento varchar(255) = NULL,
-@Código_Pagamento int = NULL,
-@Tipo_Cartão varchar(255) = NULL,
-@GuidVenda varchar(255) = NULL
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@FORMA int = NULL,
+@VALOR decimal(18,4) = NULL,
+@TP_CARTAO varchar(100) = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [pedido] ([Código], [Código Loja], [Forma Pagamento], [Código Pagamento], [Tipo Cartão], [GuidVenda]) VALUES (@Código, @Código_Loja, @Forma_Pagamento, @Código_Pagamento, @Tipo_Cartão, @GuidVenda)
+-- one payment line of the order (numbered within it)
+DECLARE @ID_PAGAMENTO int
+SELECT @ID_PAGAMENTO = ISNULL(MAX([ID_PAGAMENTO]), 0) + 1 FROM [pedido] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA
+INSERT INTO [pedido] ([ID_PEDIDO], [ID_LOJA], [Código Loja], [ID_PAGAMENTO], [FORMA], [VALOR], [TP_CARTAO], [GuidVenda], [DT_ATUALIZACAO])
+VALUES (@ID_PEDIDO, @ID_LOJA, @ID_LOJA, @ID_PAGAMENTO, @FORMA, @VALOR, @TP_CARTAO, @GuidVenda, GETDATE())
 GO
 CREATE PROCEDURE [PEDIDO_PAGAMENTO_Listar]
-@Código int = NULL,
-@Código_Loja int = NULL
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+SELECT [ID_PEDIDO], [ID_LOJA], [ID_PAGAMENTO], [FORMA], [VALOR], [TP_CARTAO], [TIPO], [GuidVenda]
+FROM [pedido]
+WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [ID_PAGAMENTO] IS NOT NULL
+ORDER BY [ID_PAGAMENTO]
 GO
 CREATE PROCEDURE [PEDIDO_PRODUTOIDENT_DELETE]
 @ID_PEDIDO int = NULL,
@@ -12618,21 +13614,23 @@ GO
 CREATE PROCEDURE [Pedido_Seleciona_Pontos_Impressao]
 @Mesa int = NULL,
 @Terminal int = NULL,
-@Cozinha varchar(255) = NULL,
-@Copa varchar(255) = NULL,
-@Copa2 varchar(255) = NULL,
-@Copa3 varchar(255) = NULL,
-@Bar varchar(255) = NULL,
+@Cozinha varchar(100) = NULL,
+@Copa varchar(100) = NULL,
+@Copa2 varchar(100) = NULL,
+@Copa3 varchar(100) = NULL,
+@Bar varchar(100) = NULL,
 @Encerrado bit = NULL,
-@Copa4 varchar(255) = NULL,
-@Copa5 varchar(255) = NULL,
-@Copa6 varchar(255) = NULL,
-@Copa7 varchar(255) = NULL,
-@Copa8 varchar(255) = NULL,
-@Copa9 varchar(255) = NULL,
-@Copa10 varchar(255) = NULL
+@Copa4 varchar(100) = NULL,
+@Copa5 varchar(100) = NULL,
+@Copa6 varchar(100) = NULL,
+@Copa7 varchar(100) = NULL,
+@Copa8 varchar(100) = NULL,
+@Copa9 varchar(100) = NULL,
+@Copa10 varchar(100) = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Mesa IS NULL OR [Mesa] = @Mesa)
+SELECT DISTINCT [Local Impressão] FROM [Movimentação]
+WHERE [MESA] = @Mesa AND [Terminal] = @Terminal AND ISNULL([Encerrado], 0) = ISNULL(@Encerrado, 0) AND ISNULL([Impresso], 0) = 0
+  AND [Local Impressão] IN (@Cozinha, @Copa, @Copa2, @Copa3, @Bar, @Copa4, @Copa5, @Copa6, @Copa7, @Copa8, @Copa9, @Copa10)
 GO
 CREATE PROCEDURE [PEDIDO_SUBTOTAIS]
 @Código int = NULL,
@@ -12641,13 +13639,27 @@ AS
 SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [PEDIDO_TOTAIS]
-@Código int = NULL,
-@pedidoLOAD decimal(18,4) = NULL,
-@pedidoLOAD2 bit = NULL,
-@p4 decimal(18,4) = NULL,
-@tipoTaxa varchar(255) = NULL
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@FLG_RETIRADA bit = NULL,
+@TIPO_DESPESA int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código)
+-- the order's totals from its active items, with the store's delivery fee unless it is picked up:
+-- @TIPO_DESPESA 1 the fee is a percentage of the goods, 2 a fixed value, any other none
+DECLARE @Mercadorias decimal(18,4), @Desconto decimal(18,4), @Quantidade decimal(18,4), @Taxa decimal(18,4), @Despesa decimal(18,4)
+SELECT @Mercadorias = ISNULL(SUM([SUBTOTAL]), 0), @Desconto = ISNULL(SUM(ISNULL([DESCONTO_ITEM], 0) + ISNULL([DESCONTO_PEDIDO], 0) + ISNULL([DescontoSocioTorcedor], 0)), 0),
+       @Quantidade = ISNULL(SUM([Quantidade]), 0)
+FROM [pedido_item] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND ISNULL([STATUS], 0) = 0
+SELECT TOP 1 @Taxa = CONVERT(decimal(18,4), ISNULL(NULLIF([Taxa Entrega], ''), '0')) FROM [Configurações Entrega]
+SET @Despesa = CASE WHEN ISNULL(@FLG_RETIRADA, 0) = 1 THEN 0
+                    WHEN @TIPO_DESPESA = 1 THEN ROUND((@Mercadorias - @Desconto) * ISNULL(@Taxa, 0) / 100, 2)
+                    WHEN @TIPO_DESPESA = 2 THEN ISNULL(@Taxa, 0)
+                    ELSE 0 END
+UPDATE [pedido] SET [TOTAL_MERCADORIAS] = @Mercadorias, [Subtotal] = @Mercadorias - @Desconto, [Desconto] = @Desconto,
+  [DESPESA_SERVICO] = @Despesa, [TOTAL] = @Mercadorias - @Desconto + @Despesa, [FLG_RETIRADA] = ISNULL(@FLG_RETIRADA, 0), [DT_ATUALIZACAO] = GETDATE()
+WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL
+SELECT [TOTAL_MERCADORIAS], [Subtotal] AS [SUBTOTAL], [Desconto] AS [DESCONTO], [DESPESA_SERVICO], [TOTAL]
+FROM [pedido] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL
 GO
 CREATE PROCEDURE [PEDIDO_TOTAIS_PAGAMENTO]
 @Código int = NULL,
@@ -12656,17 +13668,23 @@ AS
 SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
 GO
 CREATE PROCEDURE [PEDIDO_TROCAR_STATUS]
-@Código int = NULL,
-@Código_Loja int = NULL,
-@Operador varchar(255) = NULL,
+@ID_PEDIDO int = NULL,
+@ID_LOJA int = NULL,
+@OPERADOR varchar(100) = NULL,
 @STATUS int = NULL,
-@GuidVenda varchar(255) = NULL
+@GuidVenda varchar(50) = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Código IS NULL OR [Código] = @Código) AND (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja) AND (@GuidVenda IS NULL OR [GuidVenda] = @GuidVenda)
+UPDATE [pedido] SET [STATUS_INICIAL] = [STATUS], [STATUS_FINAL] = @STATUS, [STATUS] = @STATUS, [OPERADOR] = @OPERADOR,
+  [GuidVenda] = ISNULL(@GuidVenda, [GuidVenda]), [DT_ALTERACAO] = GETDATE(), [DT_ATUALIZACAO] = GETDATE()
+WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL
+SELECT [Contador] FROM [pedido] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL
 GO
 CREATE PROCEDURE [PedidoEntregueGeraNumero]
+@Guid varchar(50) = NULL
 AS
-SELECT * FROM [pedido]
+-- a new delivered-order number, handed to the request @Guid
+INSERT INTO [Pedido Entregue Numeros] ([Guid], [Data]) VALUES (@Guid, GETDATE())
+SELECT [Número Pedido Entregue] FROM [Pedido Entregue Numeros] WHERE [Guid] = @Guid
 GO
 CREATE PROCEDURE [PEDIDOITEM_DESCONTO_UPDATE]
 @Código int = NULL,
@@ -12677,85 +13695,107 @@ AS
 UPDATE [pedido_item] SET [SEQ_ITEM_PEDIDO] = @SEQ_ITEM_PEDIDO, [DESCONTO_PEDIDO] = @DESCONTO_PEDIDO WHERE [Código] = @Código AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [PEDIDOITEM_IDENTIFICADOR_DELETE]
-@InputDado varchar(255) = NULL,
+@ID_PEDIDO varchar(50) = NULL,
 @Código_Loja int = NULL
 AS
-DELETE FROM [PEDIDOITEM_IDENTIFICADOR] WHERE [Código Loja] = @Código_Loja
+DELETE FROM [PEDIDOITEM_IDENTIFICADOR] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [Código Loja] = @Código_Loja
 GO
 CREATE PROCEDURE [Pedidos_Cancelados_Central_Entrega_Insert]
 @Mesa int = NULL,
-@Contador decimal(18,4) = NULL,
+@Contador int = NULL,
 @Motivo varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL,
 @DtHoraExclusao datetime = NULL,
 @Encerrado bit = NULL,
-@Cupom decimal(18,4) = NULL
+@Cupom int = NULL
 AS
-INSERT INTO [Pedidos Cancelados] ([Mesa], [Loja]) VALUES (@Mesa, @Loja)
+-- without the order's coupon, the central's coupon of the table's items is taken
+INSERT INTO [Pedidos Cancelados Central Entrega] ([Cupom], [Loja Destino], [Contador Inteiro], [Motivo], [Operador], [Data/Hora Exclusao])
+VALUES (ISNULL(NULLIF(@Cupom, 0), (SELECT TOP 1 [Nº Cupom Entrega central] FROM [Movimentação] WHERE [MESA] = @Mesa AND ISNULL([Encerrado], 0) = ISNULL(@Encerrado, 0) AND [Contador Inteiros] = @Contador)),
+        @Loja, @Contador, @Motivo, @Operador, @DtHoraExclusao)
 GO
 CREATE PROCEDURE [Pedidos_Compras_Encomendado]
-@CONTADOR varchar(255) = NULL,
-@CONTADOR2 varchar(255) = NULL,
+@CodigoProduto float = NULL,
+@Loja int = NULL,
 @Quantidade decimal(18,4) = NULL
 AS
-SELECT * FROM [Pedidos Compras]
+UPDATE [Estoque] SET [Quantidade Pedido] = ISNULL([Quantidade Pedido], 0) + @Quantidade WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Pedidos_Compras_Entregues_Insert_01_30]
-@Pedido varchar(255) = NULL,
+@Pedido int = NULL,
 @DataEntrada datetime = NULL,
-@Data_Pedido datetime = NULL,
-@GridView2 varchar(255) = NULL,
-@ItemQuantidade decimal(18,4) = NULL,
-@Fornecedor varchar(255) = NULL,
-@GridView22 varchar(255) = NULL,
-@GridView23 varchar(255) = NULL,
+@DataPedido datetime = NULL,
+@CodigoProduto float = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Fornecedor varchar(100) = NULL,
+@Preco decimal(18,4) = NULL,
+@Valor decimal(18,4) = NULL,
 @Bonificado bit = NULL,
-@p10 varchar(255) = NULL,
-@itemDesconto decimal(18,4) = NULL,
-@itemAcrescimo decimal(18,4) = NULL,
-@itemFrete decimal(18,4) = NULL,
-@ValorItemICMS decimal(18,4) = NULL,
-@NumeroNotaFiscal decimal(18,4) = NULL,
-@TerminalNumero decimal(18,4) = NULL,
+@AliquotaICMSNota decimal(18,4) = NULL,
+@Desconto decimal(18,4) = NULL,
+@Acrescimo decimal(18,4) = NULL,
+@Frete decimal(18,4) = NULL,
+@ValorICMS decimal(18,4) = NULL,
+@NotaFiscal varchar(100) = NULL,
+@Terminal int = NULL,
 @Loja int = NULL,
-@p18 decimal(18,4) = NULL,
-@p19 bit = NULL,
-@p20 decimal(18,4) = NULL,
-@GridView24 varchar(255) = NULL,
-@GridView25 varchar(255) = NULL,
-@vVencimento datetime = NULL,
-@Data_Emissão datetime = NULL,
-@ToShortDateString datetime = NULL,
-@ItemCFOP varchar(255) = NULL,
-@ItemCST varchar(255) = NULL,
-@ItemAliquotaICMS decimal(18,4) = NULL,
-@ItemAliquotaIPI decimal(18,4) = NULL,
-@ItemIPI decimal(18,4) = NULL,
-@CodigoFornecedor decimal(18,4) = NULL,
-@CNPJFornecedor varchar(255) = NULL,
-@InscricaoFornecedor varchar(255) = NULL,
-@EstadoFornecedor varchar(255) = NULL,
-@ModeloNota varchar(255) = NULL,
-@SerieNota varchar(255) = NULL,
+@CodigoLogin int = NULL,
+@Cancelado bit = NULL,
+@RefPedido int = NULL,
+@Grupo varchar(100) = NULL,
+@Subgrupo varchar(100) = NULL,
+@DataVencimento datetime = NULL,
+@DataEmissao datetime = NULL,
+@DataAlteracao datetime = NULL,
+@CFOP varchar(10) = NULL,
+@CST varchar(10) = NULL,
+@CSOSN bit = NULL,
+@AliquotaICMS decimal(18,4) = NULL,
+@ValorIPI decimal(18,4) = NULL,
+@IPI decimal(18,4) = NULL,
+@CodigoFornecedor int = NULL,
+@CNPJFornecedor varchar(100) = NULL,
+@InscricaoFornecedor varchar(20) = NULL,
+@EstadoFornecedor varchar(50) = NULL,
+@ModeloNota varchar(100) = NULL,
+@SerieNota varchar(100) = NULL,
 @BaseCalculoICMS decimal(18,4) = NULL,
 @BaseCalculoICMSST decimal(18,4) = NULL,
-@ItemICMSST decimal(18,4) = NULL,
-@CustoRateiaProduto varchar(255) = NULL,
-@CustoRateiaProduto2 varchar(255) = NULL,
-@itemSeguro decimal(18,4) = NULL,
-@Frete_por_Conta decimal(18,4) = NULL,
-@Transportadora int = NULL,
-@CNPJTransportadora varchar(255) = NULL,
-@Estado_Transportadora int = NULL,
-@Placa_Veiculo varchar(255) = NULL,
-@xAvulso bit = NULL,
-@xTributoCompra varchar(255) = NULL,
-@RelatorioDRE varchar(255) = NULL,
-@RelatorioDRE2 varchar(255) = NULL,
-@CalculaPercentualProduto varchar(255) = NULL
+@ICMSST decimal(18,4) = NULL,
+@CustoProduto decimal(18,4) = NULL,
+@ValorTotalNF decimal(18,4) = NULL,
+@Seguro decimal(18,4) = NULL,
+@FretePorConta decimal(18,4) = NULL,
+@Transportadora varchar(100) = NULL,
+@CNPJTransportadora varchar(20) = NULL,
+@EstadoTransportadora varchar(2) = NULL,
+@PlacaVeiculo varchar(100) = NULL,
+@EntraEstoque bit = NULL,
+@TributoCompra varchar(100) = NULL,
+@PlanoContas varchar(100) = NULL,
+@PlanoContas2 varchar(100) = NULL,
+@Percentual decimal(18,4) = NULL,
+@DividirPor varchar(100) = NULL,
+@Situacao varchar(100) = NULL,
+@ModeloXML varchar(10) = NULL,
+@ChaveNFe varchar(60) = NULL,
+@CstPis varchar(10) = NULL,
+@TipoCalculoPis varchar(20) = NULL,
+@AliquotaPercentualPis decimal(18,4) = NULL,
+@AliquotaValorPis decimal(18,4) = NULL,
+@BaseCalculoPis decimal(18,4) = NULL,
+@ValorPis decimal(18,4) = NULL,
+@CstCofins varchar(10) = NULL,
+@TipoCalculoCofins varchar(20) = NULL,
+@AliquotaPercentualCofins decimal(18,4) = NULL,
+@AliquotaValorCofins decimal(18,4) = NULL,
+@BaseCalculoCofins decimal(18,4) = NULL,
+@ValorCofins decimal(18,4) = NULL
 AS
-INSERT INTO [Pedidos Compras Entregues] ([Pedido], [Data Pedido], [Fornecedor], [Bonificado], [Loja], [Data Emissão], [Frete por Conta], [Transportadora], [Estado Transportadora], [Placa Veiculo]) VALUES (@Pedido, @Data_Pedido, @Fornecedor, @Bonificado, @Loja, @Data_Emissão, @Frete_por_Conta, @Transportadora, @Estado_Transportadora, @Placa_Veiculo)
+INSERT INTO [Pedidos Compras Entregues] ([Nº Pedido], [Data Entrega], [Data Pedido], [CÓDIGO PRODUTO], [Quantidade Entregue], [Fornecedor], [Preço Compra], [Valor], [Bonificado], [ICMS Aliquota Nota], [Desconto], [Acrescimo], [Frete], [Valor ICMS], [NF], [Nº Terminal], [Loja], [Código Login], [Deletado], [Ref Pedido], [Grupo], [Subgrupo], [Data Vencimento], [Data Emissão], [Data], [CFOP], [CST], [CSOSN], [Aliquota ICMS], [Valor IPI], [IPI], [Código Fonrnecedor], [CGC Fornecedor], [Inscrição Estadual], [Estado], [Modelo NF], [Serie NF], [Base Calculo ICMS], [Base Calculo ICMS ST], [ICMS ST], [Custo Produto], [Valor Total NF], [Seguro], [Frete por Conta], [Transportadora], [CGC Transportadora], [Estado Transportadora], [Placa Veiculo], [Entra Estoque], [Tributo Compra], [Plano de Contas], [Plano de Contas2], [%], [Dividido por], [Situação], [Modelo XML], [Chave NFe], [CST PIS], [PIS Tipo Calculo], [PIS Aliquota Percentual], [PIS Aliquota Valor], [PIS Base Calculo], [PIS Valor], [CST COFINS], [COFINS Tipo Calculo], [COFINS Aliquota Percentual], [COFINS Aliquota Valor], [COFINS Base Calculo], [COFINS Valor], [Produto])
+SELECT @Pedido, @DataEntrada, @DataPedido, @CodigoProduto, @Quantidade, @Fornecedor, @Preco, @Valor, @Bonificado, @AliquotaICMSNota, @Desconto, @Acrescimo, @Frete, @ValorICMS, @NotaFiscal, @Terminal, @Loja, @CodigoLogin, @Cancelado, @RefPedido, @Grupo, @Subgrupo, @DataVencimento, @DataEmissao, @DataAlteracao, @CFOP, @CST, @CSOSN, @AliquotaICMS, @ValorIPI, @IPI, @CodigoFornecedor, @CNPJFornecedor, @InscricaoFornecedor, @EstadoFornecedor, @ModeloNota, @SerieNota, @BaseCalculoICMS, @BaseCalculoICMSST, @ICMSST, @CustoProduto, @ValorTotalNF, @Seguro, @FretePorConta, @Transportadora, @CNPJTransportadora, @EstadoTransportadora, @PlacaVeiculo, @EntraEstoque, @TributoCompra, @PlanoContas, @PlanoContas2, @Percentual, @DividirPor, @Situacao, @ModeloXML, @ChaveNFe, @CstPis, @TipoCalculoPis, @AliquotaPercentualPis, @AliquotaValorPis, @BaseCalculoPis, @ValorPis, @CstCofins, @TipoCalculoCofins, @AliquotaPercentualCofins, @AliquotaValorCofins, @BaseCalculoCofins, @ValorCofins,
+  (SELECT [Nome Produto] FROM [Estoque] WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Pedidos_Entregador_Seleciona]
 @Codigo float = NULL,
@@ -12765,24 +13805,34 @@ SELECT * FROM [pedido] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo) AND (@Loja 
 GO
 CREATE PROCEDURE [Pedidos_Recebidos_Central_Entrega_Insert]
 @Nº_Cupom int = NULL,
-@Retorno1 decimal(18,4) = NULL,
-@guidVendaGravar varchar(255) = NULL
+@Nº_Cupom_Central int = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [Pedidos Recebidos Central Entrega] ([Nº Cupom]) VALUES (@Nº_Cupom)
+INSERT INTO [Pedidos Recebidos Central Entrega] ([Nº Cupom], [Nº Cupom Central], [GuidVenda]) VALUES (@Nº_Cupom, @Nº_Cupom_Central, @GuidVenda)
 GO
 CREATE PROCEDURE [Pesquisa_Clientes_Numerico]
-@Pesquisa varchar(255) = NULL,
-@BuscaRapida varchar(255) = NULL
+@Pesquisa varchar(50) = NULL,
+@BuscaRapida int = NULL,
+@Loja int = NULL
 AS
 SELECT * FROM [Clientes]
+WHERE @Pesquisa = 'Código' AND [Código Cliente] = @BuscaRapida AND (@Loja IS NULL OR [Loja] = @Loja)
 GO
 CREATE PROCEDURE [Pesquisa_Clientes_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(50) = NULL,
 @BuscaRapida varchar(255) = NULL,
-@Loja int = NULL,
-@Loja2 decimal(18,4) = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+SELECT * FROM [Clientes]
+WHERE (@Loja IS NULL OR [Loja] = @Loja)
+  AND ((@Pesquisa = 'Código Externo' AND CONVERT(varchar(50), [CodigoExterno]) LIKE @BuscaRapida)
+    OR (@Pesquisa = 'Endereço' AND [Endereço] LIKE @BuscaRapida)
+    OR (@Pesquisa = 'Nome' AND [Nome Cliente] LIKE @BuscaRapida)
+    OR (@Pesquisa = 'Telefone' AND ([Telefone] LIKE @BuscaRapida OR [Telefone_Celular] LIKE @BuscaRapida OR [Telefone_comercial] LIKE @BuscaRapida))
+    OR (@Pesquisa = 'Cracha' AND CONVERT(varchar(50), [Numero Cracha]) LIKE @BuscaRapida)
+    OR (@Pesquisa = 'CPF' AND REPLACE(REPLACE([CPF], '.', ''), '-', '') LIKE @BuscaRapida)
+    OR (@Pesquisa = 'CNPJ' AND (REPLACE(REPLACE(REPLACE([CGC], '.', ''), '-', ''), '/', '') LIKE @BuscaRapida OR REPLACE(REPLACE(REPLACE([CNPJ], '.', ''), '-', ''), '/', '') LIKE @BuscaRapida)))
+ORDER BY [Nome Cliente]
 GO
 CREATE PROCEDURE [Plano_Contas_Carrega_Grade]
 AS
@@ -12872,206 +13922,477 @@ INSERT INTO [Pontos Franquia] ([Data Lançamento], [Operador], [Código Loja], [
 VALUES (@DataLancamento, @Operador, @Código_Loja, @DataPontuacao, @CodigoMotivo, @NomeMotivo, @QtdePontos)
 GO
 CREATE PROCEDURE [Portaria_Update_Produto]
-@Mesa decimal(18,4) = NULL,
+@Mesa int = NULL,
 @Gerado bit = NULL,
 @Data_Hora_Venda datetime = NULL,
-@Cliente varchar(255) = NULL,
-@Loja_Cliente decimal(18,4) = NULL
+@Cliente int = NULL,
+@Loja_Cliente int = NULL
 AS
-UPDATE [Produto] SET [Data/Hora Venda] = @Data_Hora_Venda, [Cliente] = @Cliente WHERE [Loja Cliente] = @Loja_Cliente
+UPDATE [Movimentação] SET [Gerado] = @Gerado, [Data/Hora] = @Data_Hora_Venda, [Código Cliente] = @Cliente, [Loja Cliente] = @Loja_Cliente
+WHERE [MESA] = @Mesa
 GO
 CREATE PROCEDURE [Proc_Rel_12_ProdutoCMV]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@CustoAtual bit = NULL,
-@Loja int = NULL,
-@Grupo varchar(255) = NULL,
-@SubGrupo varchar(255) = NULL,
-@ChkCortesias bit = NULL,
-@SelecaoLojas varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@CustoAtual bit = 0,
+@PorLoja bit = 0,
+@PorGrupo bit = 0,
+@PorSubgrupo bit = 0,
+@SemCortesias bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data/Hora Venda] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- the cost of goods sold per product of the period (by store, group, subgroup when asked), at the cost of the sale
+-- or the current cost (@CustoAtual); @SelecaoLojas: the screen's store condition on P (e.g. (P.Loja IN (1,3)))
+DECLARE @Custo nvarchar(200), @Campos nvarchar(1000), @Grupos nvarchar(200), @Onde nvarchar(2000), @Comando nvarchar(4000)
+SET @Custo = CASE WHEN @CustoAtual = 1 THEN N'E.[Preço Compra] / E.[Dividido por]' ELSE N'P.[Preço Compra] / P.[Dividido por]' END
+SET @Grupos = N'P.[Código Produto], P.[Nome Produto]' + CASE WHEN @PorLoja = 1 THEN N', P.[Loja]' ELSE N'' END
+  + CASE WHEN @PorGrupo = 1 THEN N', P.[Grupo]' ELSE N'' END + CASE WHEN @PorSubgrupo = 1 THEN N', P.[Subgrupo]' ELSE N'' END
+SET @Onde = N'ISNULL(P.[Composição], 0) = 0' + CASE WHEN @SemCortesias = 1 THEN N' AND ISNULL(P.[Cortesia], 0) = 0' ELSE N'' END
+  + N' AND P.[Data Caixa] >= @Inicio AND P.[Data Caixa] <= @Fim AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+  + CASE WHEN @CustoAtual = 1 THEN N' AND E.[Preço Compra] > 0' ELSE N' AND P.[Preço Compra] > 0' END + N' AND P.[Preço] > 0'
+SET @Comando = N'SELECT ' + @Grupos + N',
+SUM(P.[Quantidade]) AS [Qtde Venda],
+SUM((' + @Custo + N') * P.[Quantidade]) / SUM(P.[Quantidade]) AS [CMV],
+100 * (SUM((' + @Custo + N') * P.[Quantidade]) / SUM(P.[Preço] * P.[Quantidade])) AS [% CMV],
+SUM((' + @Custo + N') * P.[Quantidade]) AS [Total Custo],
+SUM(P.[Preço] * P.[Quantidade]) / SUM(P.[Quantidade]) AS [Preço Venda],
+SUM(P.[Preço] * P.[Quantidade]) AS [Total Vendas],
+(SUM(P.[Preço] * P.[Quantidade]) - SUM((' + @Custo + N') * P.[Quantidade])) / SUM(P.[Quantidade]) AS [Margem Contribuição],
+SUM(P.[Preço] * P.[Quantidade]) - SUM((' + @Custo + N') * P.[Quantidade]) AS [Total Margem],
+100 * (SUM(P.[Quantidade]) / (SELECT SUM(P1.[Quantidade]) FROM [Produto] P1 INNER JOIN [Estoque] E1 ON P1.[Código Produto] = E1.[Código Produto] AND P1.[Loja] = E1.[Loja] WHERE '
+  + REPLACE(REPLACE(@Onde, 'P.', 'P1.'), 'E.', 'E1.') + N')) AS [% Vendas Qtde]
+FROM [Produto] P INNER JOIN [Estoque] E ON P.[Código Produto] = E.[Código Produto] AND P.[Loja] = E.[Loja]
+WHERE ' + @Onde + N'
+GROUP BY ' + @Grupos
+EXEC sp_executesql @Comando, N'@Inicio datetime, @Fim datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_21_ContasAPagar]
-@Data1 datetime = NULL,
-@Data2 datetime = NULL,
-@Pagas bit = NULL,
-@Excluidas bit = NULL,
-@DataInicio varchar(255) = NULL,
-@Loja int = NULL,
-@Abertas bit = NULL
+@Inicio varchar(30) = NULL,
+@Fim varchar(30) = NULL,
+@Pagas bit = 0,
+@Excluidas bit = 0,
+@CampoData varchar(100) = NULL,
+@SelecaoLojas varchar(4000) = NULL,
+@Abertas bit = 0
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Atualização] BETWEEN @Data1 AND @Data2
+-- the bills to pay of the period by the date column the screen chose (@CampoData), or by control number when it gives none;
+-- only paid ones (@Pagas), only open ones (@Abertas), the deleted ones instead of the others (@Excluidas);
+-- @SelecaoLojas: the screen's store condition (e.g. (Loja = 1 OR Loja = 2))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT * FROM [Contas a Pagar] WHERE '
+  + CASE WHEN @Pagas = 1 THEN N'[Pagamento] = 1 AND ' ELSE N'' END
+  + CASE WHEN @Abertas = 1 THEN N'ISNULL([Pagamento], 0) = 0 AND ' ELSE N'' END
+  + CASE WHEN @Excluidas = 1 THEN N'[Deletado] = 1 AND ' ELSE N'ISNULL([Deletado], 0) = 0 AND ' END
+  + CASE WHEN ISNULL(@CampoData, '') <> '' THEN N'[' + REPLACE(@CampoData, ']', '') + N'] >= CONVERT(datetime, @I) AND [' + REPLACE(@CampoData, ']', '') + N'] <= CONVERT(datetime, @F)'
+         ELSE N'[N Controle] >= CONVERT(int, @I) AND [N Controle] <= CONVERT(int, @F)' END
+  + N' AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+EXEC sp_executesql @Comando, N'@I varchar(30), @F varchar(30)', @Inicio, @Fim
 GO
 CREATE PROCEDURE [Proc_Rel_22_ContasAPagarMensal]
-@Excluidas bit = NULL,
-@Pagas bit = NULL,
-@Abertas bit = NULL,
-@x01Campo varchar(255) = NULL,
-@DataEscolhida varchar(255) = NULL
+@Excluidas bit = 0,
+@Pagas bit = 0,
+@Abertas bit = 0,
+@Campo varchar(100) = NULL,
+@DataEscolhida varchar(100) = NULL,
+@Ano int = NULL,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Contas a Pagar]
+-- the bills to pay of the year month by month per chart-of-accounts entry (@Campo, [Plano de Contas] or [Plano de Contas2]),
+-- by the date column the screen chose; purchase bills are split over the delivered orders' accounts by their share ([%]);
+-- @SelecaoLojas: the screen's store condition on C (e.g. (C.Loja = 1))
+DECLARE @Col nvarchar(110), @Data nvarchar(110), @Onde nvarchar(1000), @Meses nvarchar(2000), @Comando nvarchar(4000)
+SET @Col = N'[' + REPLACE(REPLACE(@Campo, '[', ''), ']', '') + N']'
+SET @Data = N'C.[' + REPLACE(REPLACE(@DataEscolhida, '[', ''), ']', '') + N']'
+SET @Onde = CASE WHEN @Pagas = 1 THEN N'C.[Pagamento] = 1' WHEN @Abertas = 1 THEN N'ISNULL(C.[Pagamento], 0) = 0' ELSE N'1 = 1' END
+  + N' AND C.[Valor] > 0 AND YEAR(' + @Data + N') = @A AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+  + CASE WHEN @Excluidas = 1 THEN N' AND C.[Deletado] = 1' ELSE N' AND ISNULL(C.[Deletado], 0) = 0' END
+SET @Meses = N'SUM(CASE WHEN M = 1 THEN V ELSE 0 END) AS [Jan], SUM(CASE WHEN M = 2 THEN V ELSE 0 END) AS [Fev], SUM(CASE WHEN M = 3 THEN V ELSE 0 END) AS [Mar],
+SUM(CASE WHEN M = 4 THEN V ELSE 0 END) AS [Abr], SUM(CASE WHEN M = 5 THEN V ELSE 0 END) AS [Mai], SUM(CASE WHEN M = 6 THEN V ELSE 0 END) AS [Jun],
+SUM(CASE WHEN M = 7 THEN V ELSE 0 END) AS [Jul], SUM(CASE WHEN M = 8 THEN V ELSE 0 END) AS [Ago], SUM(CASE WHEN M = 9 THEN V ELSE 0 END) AS [Set],
+SUM(CASE WHEN M = 10 THEN V ELSE 0 END) AS [Out], SUM(CASE WHEN M = 11 THEN V ELSE 0 END) AS [Nov], SUM(CASE WHEN M = 12 THEN V ELSE 0 END) AS [Dez], SUM(V) AS [Total]'
+SET @Comando = N'SELECT TMP.' + @Col + N', ' + @Meses + N'
+FROM (SELECT C.' + @Col + N', MONTH(' + @Data + N') AS M, C.[Valor] AS V FROM [Contas a Pagar] C WHERE ' + @Onde + N' AND ISNULL(C.[Compra], 0) = 0
+UNION ALL
+SELECT P.' + @Col + N', MONTH(' + @Data + N') AS M, C.[Valor] / 100 * P.[%] AS V FROM [Contas a Pagar] C INNER JOIN [Pedidos Compras Entregues] P ON C.[Nº Pedido] = P.[Nº Pedido] WHERE ' + @Onde + N' AND C.[Compra] = 1) TMP
+GROUP BY TMP.' + @Col
+EXEC sp_executesql @Comando, N'@A int', @Ano
 GO
 CREATE PROCEDURE [Proc_Rel_23_EstoqueProdutos]
-@ChkFornecedor bit = NULL,
-@Inventario bit = NULL,
-@ChkInsumos bit = NULL,
-@ChkProcessados bit = NULL,
-@EstoqueMaiorZero bit = NULL,
-@SelecaoLojas varchar(255) = NULL
+@PorFornecedor bit = 0,
+@Inventario bit = 0,
+@Insumos bit = 0,
+@Processados bit = 0,
+@EstoqueMaiorZero bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Estoque]
+-- the stock of the chosen store's products, ordered by supplier (@PorFornecedor) or by group and subgroup; only the products
+-- counted at closing (@Inventario), only raw materials (@Insumos: neither composed nor processed), only processed ones
+-- (@Processados), only those in stock (@EstoqueMaiorZero); @SelecaoLojas: the screen's store condition (e.g. (Loja =1))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT [Grupo], [Subgrupo], [Código Produto], [Nome Produto], [Quantidade Estoque], [Preço Venda], [Preço Compra], [Fornecedor],
+[Unidade], [Quantidade Mínima], [Unidade Compra], [Dividido por],
+[Quantidade Estoque] / NULLIF([Dividido por], 0) AS [Quantidade Compra],
+[Quantidade Estoque] * [Preço Compra] / ISNULL(NULLIF([Dividido por], 0), 1) AS [Valor]
+FROM [Estoque]
+WHERE ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+  + CASE WHEN @Inventario = 1 THEN N' AND [Inventario no Fechamento] = 1' ELSE N'' END
+  + CASE WHEN @Insumos = 1 THEN N' AND ISNULL([Produto Composto], 0) = 0 AND ISNULL([Processado], 0) = 0' ELSE N'' END
+  + CASE WHEN @Processados = 1 THEN N' AND [Processado] = 1' ELSE N'' END
+  + CASE WHEN @EstoqueMaiorZero = 1 THEN N' AND [Quantidade Estoque] > 0' ELSE N'' END
+  + CASE WHEN @PorFornecedor = 1 THEN N' ORDER BY [Fornecedor], [Nome Produto]' ELSE N' ORDER BY [Grupo], [Subgrupo], [Nome Produto]' END
+EXEC sp_executesql @Comando
 GO
 CREATE PROCEDURE [Proc_Rel_24_ListaProduto]
-@ChkExibirnoCardapio bit = NULL,
-@SelecaoLojaC decimal(18,4) = NULL
+@SoExibidosNoCardapio bit = 0,
+@Loja int = NULL
 AS
-SELECT * FROM [Produto]
+-- the chosen store's product register, only the products shown on the menu when asked
+SELECT * FROM [Estoque]
+WHERE [Loja] = @Loja AND (ISNULL(@SoExibidosNoCardapio, 0) = 0 OR ISNULL([Não Exibir no Cardápio], 0) = 0)
+ORDER BY [Grupo], [Subgrupo], [Nome Produto]
 GO
 CREATE PROCEDURE [Proc_Rel_25_ProdutoCompostoProcessado]
-@ChkProcessados bit = NULL,
-@x01SelecaoLojas varchar(255) = NULL
+@SoProcessados bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Produto]
+-- the composed products of the chosen stores, only the processed ones when asked;
+-- @SelecaoLojas: the screen's store condition (e.g. (Loja =1 or Loja =3))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT [Código Produto], [Nome Produto], [Grupo], [Subgrupo], [Unidade], [Preço Compra], [Processado], [Preço Venda] FROM [Estoque] WHERE '
+  + CASE WHEN @SoProcessados = 1 THEN N'[Processado] = 1 AND ' ELSE N'' END
+  + N'[Produto Composto] = 1 AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+EXEC sp_executesql @Comando
 GO
 CREATE PROCEDURE [Proc_Rel_26_Observacao]
 AS
 SELECT * FROM [Observações]
 GO
 CREATE PROCEDURE [Proc_Rel_31_Descontos]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@ChkCupom bit = NULL,
-@Código_Validador int = NULL,
-@ChkCaixa bit = NULL,
-@ChkPeriodo bit = NULL,
-@Operador varchar(255) = NULL,
-@ChkCortesias bit = NULL,
-@x01Replace varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@PorCupom bit = 0,
+@PorValidador bit = 0,
+@PorCaixa bit = 0,
+@PorPeriodo bit = 0,
+@PorOperador bit = 0,
+@SemCortesias bit = 0,
+@ColunasSetores varchar(4000) = NULL,
+@ColunaTotal varchar(100) = NULL,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Descontos] WHERE (@Código_Validador IS NULL OR [Código Validador] = @Código_Validador) AND [Data Caixa] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- the discounts of the period per day and reason (and per coupon, validator, till, period, operator when asked), with the
+-- screen's per-sector columns (@ColunasSetores: its subqueries, each ending in a comma) and the total under @ColunaTotal;
+-- @SelecaoLojas: the screen's store condition on C (e.g. (C.Loja = 1))
+DECLARE @Iguais nvarchar(400), @Lojas nvarchar(4000), @Comando nvarchar(4000)
+SET @Lojas = ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+SET @Iguais = CASE WHEN @PorCupom = 1 THEN N' AND [Nº Cupom] = C.[Nº Cupom]' ELSE N'' END
+  + CASE WHEN @PorValidador = 1 THEN N' AND [Código Validador] = C.[Código Validador]' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N' AND [Nº Caixa] = C.[Nº Caixa]' ELSE N'' END
+  + CASE WHEN @PorPeriodo = 1 THEN N' AND [Período] = C.[Período]' ELSE N'' END
+  + CASE WHEN @PorOperador = 1 THEN N' AND [Operador] = C.[Operador]' ELSE N'' END
+SET @Comando = N'SELECT C.[Data Caixa], '
+  + CASE WHEN @PorCupom = 1 THEN N'C.[Nº Cupom], ' ELSE N'' END + N'C.[Motivo], '
+  + CASE WHEN @PorValidador = 1 THEN N'C.[Código Validador], ' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N'C.[Nº Caixa] AS [Caixa], ' ELSE N'' END
+  + CASE WHEN @PorPeriodo = 1 THEN N'C.[Período] AS [Período], ' ELSE N'' END
+  + CASE WHEN @PorOperador = 1 THEN N'C.[Operador] AS [Operador], ' ELSE N'' END
+  + ISNULL(@ColunasSetores, N'')
+  + N'(SELECT SUM([Valor Desconto]) FROM [Descontos] WHERE [Motivo] = C.[Motivo] AND [Data Caixa] = C.[Data Caixa]' + @Iguais
+  + N' AND ' + REPLACE(@Lojas, 'C.', '') + N') AS [' + REPLACE(ISNULL(NULLIF(@ColunaTotal, ''), 'Total'), ']', '') + N']
+FROM [Descontos] C WHERE ' + CASE WHEN @SemCortesias = 1 THEN N'ISNULL(C.[Cortesia], 0) = 0 AND ' ELSE N'' END
+  + N'C.[Data Caixa] >= @I AND C.[Data Caixa] <= @F AND ' + @Lojas + N'
+GROUP BY C.[Data Caixa], ' + CASE WHEN @PorCupom = 1 THEN N'C.[Nº Cupom], ' ELSE N'' END + N'C.[Motivo]'
+  + CASE WHEN @PorValidador = 1 THEN N', C.[Código Validador]' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N', C.[Nº Caixa]' ELSE N'' END
+  + CASE WHEN @PorPeriodo = 1 THEN N', C.[Período]' ELSE N'' END
+  + CASE WHEN @PorOperador = 1 THEN N', C.[Operador]' ELSE N'' END
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_32_Sangrias]
 @DataInicio datetime = NULL,
 @DataFim datetime = NULL,
-@ChkCaixa bit = NULL,
-@ChkPeriodo bit = NULL,
-@ChkOperador bit = NULL,
-@SelecaoLojas varchar(255) = NULL
+@PorCaixa bit = 0,
+@PorPeriodo bit = 0,
+@PorOperador bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Sangrias Local]
+-- the tills' withdrawals of the period (with till, period and operator when asked);
+-- @SelecaoLojas: the screen's store condition (e.g. ([Loja] = 1 OR [Loja] = 3))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT [Automatico], [Data Caixa] AS [Data], [Nº Cupom], [Valor Total] AS [Valor Total], [Credor], '
+  + CASE WHEN @PorCaixa = 1 THEN N'[Nº Caixa] AS [CX], ' ELSE N'' END
+  + CASE WHEN @PorPeriodo = 1 THEN N'[Período] AS [Período], ' ELSE N'' END
+  + CASE WHEN @PorOperador = 1 THEN N'[Operador] AS [Operador], ' ELSE N'' END
+  + N'[Loja] FROM [Caixa] WHERE [Sangria] = 1 AND [Data Caixa] >= @I AND [Data Caixa] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_38_PedidoReimpresso]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@SelecaoLojas varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [pedido] WHERE [Data Movimento ECF] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- the bills printed again in the period; @SelecaoLojas: the screen's store condition (e.g. (Loja =1 or Loja =3))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT [Data Caixa], [Período], [Operador], [Data/Hora Reimpressão], [Nº Cupom], [Valor], [Loja]
+FROM (SELECT [Data Caixa], [Período], [Operador], [Data/Hora Reimpressão], [Nº Cupom], [Valor], [Código Loja] AS [Loja] FROM [Contas Reimpressas]) R
+WHERE [Data Caixa] >= @I AND [Data Caixa] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+ORDER BY [Loja], [Data Caixa], [Data/Hora Reimpressão]'
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_39_ContasCanceladas]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@SelecaoLojasC varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Lojas varchar(4000) = NULL,
+@IncluirNFCe bit = 0
 AS
-SELECT * FROM [Contas Canceladas] WHERE [Data Caixa] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- the bills cancelled in the period in the stores of @Lojas (codes separated by commas, e.g. 1,3), with the customer and,
+-- when asked, the NFC-e the bill had
+SELECT C.[Data Caixa], C.[Período], C.[Nº Caixa], C.[Operador], C.[Nº Cupom], C.[Motivo], C.[Data/Hora Cancelamento], C.[Mesa], C.[Valor], C.[Automatico],
+  C.[Código Cliente], K.[Nome Cliente], K.[Telefone] AS [Telefone Cliente], C.[Loja],
+  CASE WHEN @IncluirNFCe = 1 THEN (SELECT TOP 1 E.[Num_Serie_NF] FROM [ECF Log] E WHERE E.[NFCe] = 1 AND E.[Nº Cupom] = C.[Nº Cupom] AND E.[Loja] = C.[Loja]) END AS [Num_Serie_NF],
+  CASE WHEN @IncluirNFCe = 1 THEN (SELECT TOP 1 E.[num_cupom] FROM [ECF Log] E WHERE E.[NFCe] = 1 AND E.[Nº Cupom] = C.[Nº Cupom] AND E.[Loja] = C.[Loja]) END AS [NumNFCe],
+  CASE WHEN @IncluirNFCe = 1 THEN (SELECT TOP 1 E.[chave_nfe] FROM [ECF Log] E WHERE E.[NFCe] = 1 AND E.[Nº Cupom] = C.[Nº Cupom] AND E.[Loja] = C.[Loja]) END AS [chave_nfe],
+  CASE WHEN @IncluirNFCe = 1 THEN (SELECT TOP 1 E.[Protocolo_NFe] FROM [ECF Log] E WHERE E.[NFCe] = 1 AND E.[Nº Cupom] = C.[Nº Cupom] AND E.[Loja] = C.[Loja]) END AS [PROTOCOLO],
+  CASE WHEN @IncluirNFCe = 1 THEN (SELECT TOP 1 E.[Cancelado] FROM [ECF Log] E WHERE E.[NFCe] = 1 AND E.[Nº Cupom] = C.[Nº Cupom] AND E.[Loja] = C.[Loja]) END AS [StatusNFCe],
+  CONVERT(varchar(255), NULL) AS [MotivoRejeicaoNFCe]
+FROM [Contas Canceladas] C
+LEFT JOIN [Clientes] K ON K.[Código Cliente] = C.[Código Cliente] AND CONVERT(varchar(100), K.[Loja]) = C.[Loja Cliente]
+WHERE C.[Data Caixa] >= @DataInicio AND C.[Data Caixa] <= @DataFim
+  AND CHARINDEX(',' + CONVERT(varchar(20), C.[Loja]) + ',', ',' + REPLACE(ISNULL(@Lojas, ''), ' ', '') + ',') > 0
+ORDER BY C.[Loja], C.[Data Caixa], C.[Data/Hora Cancelamento]
 GO
 CREATE PROCEDURE [Proc_Rel_41_Inventario]
-@DtI varchar(255) = NULL,
-@DtF varchar(255) = NULL,
-@SelecaoLojaC varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Inventario]
+-- the stock counts of the period with the difference each found, per product and stock room;
+-- @SelecaoLojas: the screen's store condition on I (e.g. (I.Loja =1))
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT I.[Loja], I.[Código Inventario], I.[Operador], I.[Data], E.[Grupo], E.[Subgrupo], I.[Código Produto], E.[Nome Produto],
+I.[Inventário], I.[Estoque], I.[Diferença], ISNULL(I.[Unidade], E.[Unidade]) AS [Unidade], I.[Valor], I.[Motivo],
+CAST(I.[Código Estoque] AS nvarchar(20)) + '' - '' + ISNULL(EC.[Nome Estoque], ''ESTOQUE CENTRAL'') AS [Código Estoque]
+FROM [Inventario] I LEFT OUTER JOIN [Estoque] E ON I.[Código Produto] = E.[Código Produto] AND I.[Loja] = E.[Loja]
+LEFT OUTER JOIN [Estoque Cadastro] EC ON I.[Código Estoque] = EC.[Código Estoque] AND I.[Loja] = EC.[Loja]
+WHERE I.[Data] >= @I AND I.[Data] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+ORDER BY I.[Código Produto]'
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_42_TransferenciaEstoqueLoja]
-@StrDataInicio datetime = NULL,
-@strdataFim datetime = NULL,
-@Origem bit = NULL,
-@Destino bit = NULL,
-@Data datetime = NULL,
-@Operador varchar(255) = NULL,
-@Transferência bit = NULL,
-@Grupo bit = NULL,
-@Subgrupo bit = NULL,
-@PrecoUn bit = NULL,
-@x01SelecaoLojaC varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@PorOrigem bit = 0,
+@PorDestino bit = 0,
+@PorData bit = 0,
+@PorOperador bit = 0,
+@PorTransferencia bit = 0,
+@PorGrupo bit = 0,
+@PorSubgrupo bit = 0,
+@PorPreco bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Transferencia Estoques] WHERE [Data] BETWEEN @StrDataInicio AND @strdataFim
+-- the stock sent from store to store in the period, summed per product and per each column the screen asks for;
+-- @SelecaoLojas: the screen's store condition on T (e.g. (T.Loja = 1 OR T.Loja = 2))
+DECLARE @Colunas nvarchar(1000), @Comando nvarchar(4000)
+SET @Colunas = CASE WHEN @PorOrigem = 1 THEN N'T.[Loja], ' ELSE N'' END
+  + CASE WHEN @PorDestino = 1 THEN N'T.[Loja Destino], ' ELSE N'' END
+  + CASE WHEN @PorData = 1 THEN N'T.[Data], ' ELSE N'' END
+  + CASE WHEN @PorOperador = 1 THEN N'T.[Operador], ' ELSE N'' END
+  + CASE WHEN @PorTransferencia = 1 THEN N'T.[Código Transferencia], ' ELSE N'' END
+  + CASE WHEN @PorGrupo = 1 THEN N'E.[Grupo], ' ELSE N'' END
+  + CASE WHEN @PorSubgrupo = 1 THEN N'E.[Subgrupo], ' ELSE N'' END
+  + CASE WHEN @PorPreco = 1 THEN N'T.[Preço], ' ELSE N'' END
+  + N'T.[Código Produto], E.[Nome Produto], E.[Unidade]'
+SET @Comando = N'SELECT ' + @Colunas + N', SUM(T.[Quantidade]) AS [Quantidade], SUM(T.[Valor]) AS [Valor]
+FROM [Transferencia Estoques] T LEFT OUTER JOIN [Estoque] E ON T.[Código Produto] = E.[Código Produto] AND T.[Loja] = E.[Loja]
+WHERE T.[Data] >= @I AND T.[Data] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N' AND T.[Transferência Loja] = 1
+GROUP BY ' + @Colunas
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_43_TransferenciaEstoque]
 @DataInicio datetime = NULL,
 @DataFim datetime = NULL,
-@Loja int = NULL,
-@Origem bit = NULL,
-@Destino bit = NULL,
-@Data datetime = NULL,
-@Operador varchar(255) = NULL,
-@Transferência bit = NULL,
-@Grupo bit = NULL,
-@Subgrupo bit = NULL,
-@PrecoUn bit = NULL,
-@x01SelecaoLojaC varchar(255) = NULL
+@PorLoja bit = 0,
+@PorOrigem bit = 0,
+@PorDestino bit = 0,
+@PorData bit = 0,
+@PorOperador bit = 0,
+@PorTransferencia bit = 0,
+@PorGrupo bit = 0,
+@PorSubgrupo bit = 0,
+@PorPreco bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Transferencia Estoques] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data] BETWEEN @DataInicio AND @DataFim
+-- the stock moved between a store's stock rooms in the period, summed per product and per each column the screen asks for;
+-- @SelecaoLojas: the screen's store condition on T (e.g. (T.Loja = 1))
+DECLARE @Colunas nvarchar(1500), @Grupos nvarchar(1500), @Comando nvarchar(4000)
+SET @Colunas = CASE WHEN @PorLoja = 1 THEN N'T.[Loja], ' ELSE N'' END
+  + CASE WHEN @PorOrigem = 1 THEN N'CAST(T.[Código Estoque Origem] AS nvarchar(20)) + '' - '' + ISNULL(EO.[Nome Estoque], ''ESTOQUE CENTRAL'') AS [Estoque Origem], ' ELSE N'' END
+  + CASE WHEN @PorDestino = 1 THEN N'CAST(T.[Código Estoque Destino] AS nvarchar(20)) + '' - '' + ED.[Nome Estoque] AS [Estoque Destino], ' ELSE N'' END
+SET @Grupos = CASE WHEN @PorLoja = 1 THEN N'T.[Loja], ' ELSE N'' END
+  + CASE WHEN @PorOrigem = 1 THEN N'T.[Código Estoque Origem], EO.[Nome Estoque], ' ELSE N'' END
+  + CASE WHEN @PorDestino = 1 THEN N'T.[Código Estoque Destino], ED.[Nome Estoque], ' ELSE N'' END
+DECLARE @Demais nvarchar(500)
+SET @Demais = CASE WHEN @PorData = 1 THEN N'T.[Data], ' ELSE N'' END
+  + CASE WHEN @PorOperador = 1 THEN N'T.[Operador], ' ELSE N'' END
+  + CASE WHEN @PorTransferencia = 1 THEN N'T.[Código Transferencia], ' ELSE N'' END
+  + CASE WHEN @PorGrupo = 1 THEN N'E.[Grupo], ' ELSE N'' END
+  + CASE WHEN @PorSubgrupo = 1 THEN N'E.[Subgrupo], ' ELSE N'' END
+  + CASE WHEN @PorPreco = 1 THEN N'T.[Preço], ' ELSE N'' END
+  + N'T.[Código Produto], E.[Nome Produto], E.[Unidade]'
+SET @Comando = N'SELECT ' + @Colunas + @Demais + N', SUM(T.[Quantidade]) AS [Quantidade], SUM(T.[Valor]) AS [Valor]
+FROM [Transferencia Estoques] T LEFT OUTER JOIN [Estoque] E ON T.[Código Produto] = E.[Código Produto] AND T.[Loja] = E.[Loja]
+LEFT OUTER JOIN [Estoque Cadastro] EO ON T.[Código Estoque Origem] = EO.[Código Estoque] AND T.[Loja] = EO.[Loja]
+LEFT OUTER JOIN [Estoque Cadastro] ED ON T.[Código Estoque Destino] = ED.[Código Estoque] AND T.[Loja] = ED.[Loja]
+WHERE T.[Data] >= @I AND T.[Data] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N' AND T.[Transferência] = 1
+GROUP BY ' + @Grupos + @Demais
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_48_GiroMesa]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@Licenca_Multilojas bit = NULL,
-@Data_Caixa datetime = NULL,
-@Periodo bit = NULL,
-@Caixa bit = NULL,
-@x01SelecaoLojasC varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@PorLoja bit = 0,
+@PorDataCaixa bit = 0,
+@PorPeriodo bit = 0,
+@PorCaixa bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Giro de Mesas] WHERE [Data Caixa] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- how many times each table turned in the period and what it billed (per store, till day, period and till when asked);
+-- @SelecaoLojas: the screen's store condition on G (e.g. (G.Loja = 1))
+DECLARE @Grupos nvarchar(500), @Comando nvarchar(4000)
+SET @Grupos = CASE WHEN @PorLoja = 1 THEN N'G.[Loja], ' ELSE N'' END
+  + CASE WHEN @PorDataCaixa = 1 THEN N'G.[Data Caixa], ' ELSE N'' END
+  + CASE WHEN @PorPeriodo = 1 THEN N'G.[Período], ' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N'G.[Nº Caixa], ' ELSE N'' END + N'G.[Mesa]'
+SET @Comando = N'SELECT ' + @Grupos + N', COUNT(G.[Mesa]) AS [Giro], SUM(G.[Faturamento]) AS [Faturamento], SUM(G.[Faturamento]) / COUNT(G.[Mesa]) AS [Faturamento Medio]
+FROM [Giro de Mesas] G
+WHERE G.[Data Caixa] >= @I AND G.[Data Caixa] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+GROUP BY ' + @Grupos
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_50_FechamentoRecebidoFTP]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@Detalhe bit = NULL,
-@SelecaoLojas varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@Detalhe bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Fechamento de Caixa] WHERE [Data/Hora Abertura] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- the till closings received from the stores in the period: in detail from the imported closings (@Detalhe),
+-- else from the list of closings received; @SelecaoLojas: the screen's store condition (e.g. (Loja = 1))
+DECLARE @Comando nvarchar(4000)
+IF @Detalhe = 1
+  SET @Comando = N'SELECT [Loja], [Nº Caixa], [Data/Hora Abertura], [Contador], [Período Abertura], [Operador Abertura], [Troco], [Valor Total],
+[Data/Hora Fechamento], [Operador Fechamento], [Data Movimento], [Importado]
+FROM [Fechamento de Caixa]
+WHERE [Data/Hora Abertura] >= @I AND [Data/Hora Abertura] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N' AND [Importado] = 1
+GROUP BY [Loja], [Nº Caixa], [Data/Hora Abertura], [Contador], [Período Abertura], [Operador Abertura], [Troco], [Valor Total], [Data/Hora Fechamento], [Operador Fechamento], [Data Movimento], [Importado]
+ORDER BY [Loja], [Nº Caixa], [Data/Hora Abertura], [Contador]'
+ELSE
+  SET @Comando = N'SELECT [Loja], [Nº Caixa], [Data Caixa] AS [Data/Hora Abertura], [Nº Fechamento] AS [Contador], [Período] AS [Período Abertura]
+FROM [Fechamentos Recebidos]
+WHERE [Data Caixa] >= @I AND [Data Caixa] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+GROUP BY [Loja], [Nº Caixa], [Data Caixa], [Nº Fechamento], [Período]
+ORDER BY [Loja], [Nº Caixa], [Data Caixa], [Nº Fechamento], [Período]'
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_54_ProdutoOperador]
-@Promo_Data_Inicio datetime = NULL,
-@Promo_Data_Fim datetime = NULL,
-@Loja int = NULL,
-@Setor varchar(255) = NULL,
-@Data_Caixa datetime = NULL,
-@ChkPeriodo bit = NULL,
-@Caixa int = NULL,
-@Grupo varchar(255) = NULL,
-@SubGrupo varchar(255) = NULL,
-@x01SelecaoLojaC varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@PorLoja bit = 0,
+@PorSetor bit = 0,
+@PorDataCaixa bit = 0,
+@PorPeriodo bit = 0,
+@PorCaixa bit = 0,
+@PorGrupo bit = 0,
+@PorSubgrupo bit = 0,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the products each attendant sold in the period (per store, sector, till day, period, till, group and subgroup when asked);
+-- @SelecaoLojas: the screen's store condition on C (e.g. (C.Loja = 1))
+DECLARE @Grupos nvarchar(1000), @Comando nvarchar(4000)
+SET @Grupos = N'C.[Operador Venda], '
+  + CASE WHEN @PorLoja = 1 THEN N'C.[Loja], ' ELSE N'' END
+  + CASE WHEN @PorSetor = 1 THEN N'C.[Setor], ' ELSE N'' END
+  + CASE WHEN @PorDataCaixa = 1 THEN N'C.[Data Caixa], ' ELSE N'' END
+  + CASE WHEN @PorPeriodo = 1 THEN N'C.[Período], ' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N'C.[Nº Caixa], ' ELSE N'' END
+  + CASE WHEN @PorGrupo = 1 THEN N'C.[Grupo], ' ELSE N'' END
+  + CASE WHEN @PorSubgrupo = 1 THEN N'C.[Subgrupo], ' ELSE N'' END
+  + N'C.[Código Produto], C.[Nome Produto]'
+SET @Comando = N'SELECT ' + @Grupos + N', SUM(C.[Quantidade]) AS [Quantidade], SUM(C.[Quantidade] * C.[Preço]) AS [Valor], C.[Unidade]
+FROM [Produto] C
+WHERE C.[Data Caixa] >= @I AND C.[Data Caixa] <= @F AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N' AND ISNULL(C.[Composição], 0) = 0
+GROUP BY ' + @Grupos + N', C.[Unidade]'
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_6_FluxoCaixa]
-@arzDataUmRelatorio datetime = NULL,
-@arzDataDoisRelatorio datetime = NULL,
-@SelecaoLojas varchar(255) = NULL
+@DataInicio datetime = NULL,
+@DataFim datetime = NULL,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Fluxo de Caixa] WHERE [Data] BETWEEN @arzDataUmRelatorio AND @arzDataDoisRelatorio
+-- the unpaid bills of the period summed per due date, which the cash-flow screen lays out day by day;
+-- @SelecaoLojas: the screen's store condition (e.g. (Loja =1 or C.Loja =3), only its first alias taken off)
+DECLARE @Comando nvarchar(4000)
+SET @Comando = N'SELECT C.[Data Vencimento], SUM(C.[Valor]) AS [Valor] FROM [Contas a Pagar] C
+WHERE ISNULL(C.[Pagamento], 0) = 0 AND ISNULL(C.[Deletado], 0) = 0 AND C.[Data Vencimento] >= @I AND C.[Data Vencimento] <= @F AND '
+  + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1') + N'
+GROUP BY C.[Data Vencimento] ORDER BY C.[Data Vencimento]'
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_74_VendaProdutoAdicional]
 @DataInicio datetime = NULL,
 @DataFim datetime = NULL,
-@loja int = NULL,
-@DataCaixa bit = NULL,
-@Caixa bit = NULL,
-@Grupo varchar(255) = NULL,
-@Subgrupo varchar(255) = NULL,
-@infoGrupos varchar(255) = NULL
+@PorLoja bit = 0,
+@PorDataCaixa bit = 0,
+@PorCaixa bit = 0,
+@PorGrupo bit = 0,
+@PorSubgrupo bit = 0,
+@FiltroGrupos varchar(4000) = NULL,
+@SelecaoLojas varchar(4000) = NULL
 AS
-SELECT * FROM [Movimentação] WHERE (@loja IS NULL OR [loja] = @loja) AND [Data/Hora] BETWEEN @DataInicio AND @DataFim
+-- the extras sold with each product in the period (per store, till day, till, group and subgroup when asked);
+-- @FiltroGrupos: the screen's condition on the chosen groups and subgroups of E, starting with AND (or empty);
+-- @SelecaoLojas: the screen's store condition on P (e.g. (P.Loja = 1))
+DECLARE @Grupos nvarchar(1000), @Colunas nvarchar(1000), @Comando nvarchar(4000)
+SET @Colunas = CASE WHEN @PorLoja = 1 THEN N'CAST(P.[Loja] AS nvarchar(20)) + ''-'' + L.[Nome Loja] AS [Loja], ' ELSE N'' END
+  + CASE WHEN @PorDataCaixa = 1 THEN N'P.[Data Caixa], ' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N'P.[Nº Caixa], ' ELSE N'' END
+  + CASE WHEN @PorGrupo = 1 THEN N'E.[Grupo], ' ELSE N'' END
+  + CASE WHEN @PorSubgrupo = 1 THEN N'E.[Subgrupo], ' ELSE N'' END
+SET @Grupos = CASE WHEN @PorLoja = 1 THEN N'P.[Loja], L.[Nome Loja], ' ELSE N'' END
+  + CASE WHEN @PorDataCaixa = 1 THEN N'P.[Data Caixa], ' ELSE N'' END
+  + CASE WHEN @PorCaixa = 1 THEN N'P.[Nº Caixa], ' ELSE N'' END
+  + CASE WHEN @PorGrupo = 1 THEN N'E.[Grupo], ' ELSE N'' END
+  + CASE WHEN @PorSubgrupo = 1 THEN N'E.[Subgrupo], ' ELSE N'' END
+SET @Comando = N'SELECT ' + @Colunas + N'E.[Código Produto] AS [Código Produto], E.[Nome Produto] AS [Produto], P.[Código Produto] AS [Código Adicional],
+P.[Nome Produto] AS [Adicional], SUM(P.[Quantidade]) AS [Quantidade], SUM(P.[Quantidade] * P.[Preço]) AS [Valor]
+FROM [Produto] P INNER JOIN [Estoque] E ON P.[Código Adicional] = E.[Código Produto] AND P.[Loja] = E.[Loja]
+INNER JOIN [Lojas] L ON L.[Código Loja] = P.[Loja]
+WHERE P.[Data Caixa] >= @I AND P.[Data Caixa] <= @F AND P.[Código Adicional] <> 0 AND ' + ISNULL(NULLIF(@SelecaoLojas, ''), '1 = 1')
+  + N' ' + ISNULL(@FiltroGrupos, N'') + N' AND ISNULL(P.[Composição], 0) = 0
+GROUP BY ' + @Grupos + N'E.[Código Produto], E.[Nome Produto], P.[Código Produto], P.[Nome Produto]'
+EXEC sp_executesql @Comando, N'@I datetime, @F datetime', @DataInicio, @DataFim
 GO
 CREATE PROCEDURE [Proc_Rel_79_ClientesComDevolucaoAtrasada]
-@Operador varchar(255) = NULL,
-@NaoDevolvidos bit = NULL,
+@CodigoUsuario int = NULL,
+@NaoDevolvidos bit = 0,
 @DataInicio datetime = NULL,
 @DataFim datetime = NULL
 AS
-SELECT * FROM [Clientes] WHERE [Data Atualização] BETWEEN @DataInicio AND @DataFim
+-- the customers of orders with loaned or consigned items (note types 2 and 3) returned after the agreed day, or still not
+-- returned and overdue (@NaoDevolvidos), with the days late; only the stores of the user @CodigoUsuario and the agreed days of
+-- the period when they are given
+SELECT C.[Nome Cliente] AS [NOME], P.[ID_PEDIDO] AS [PEDIDO],
+       DATEDIFF(day, P.[DT_RETORNO_PREVISTO], ISNULL(P.[DT_RETORNO], GETDATE())) AS [DIAS]
+FROM [pedido] P
+INNER JOIN [Clientes] C ON C.[Código Cliente] = P.[Código Cliente] AND C.[Loja] = P.[Código Loja]
+WHERE P.[SEQ_ITEM_PEDIDO] IS NULL AND P.[ID_IDENT] IS NULL AND P.[ID_PAGAMENTO] IS NULL AND ISNULL(P.[STATUS], 0) <> 9
+  AND EXISTS (SELECT 1 FROM [pedido_item] I WHERE I.[ID_PEDIDO] = P.[ID_PEDIDO] AND I.[ID_LOJA] = P.[ID_LOJA] AND I.[ID_TIPO_NOTA] IN (2, 3))
+  AND ((ISNULL(@NaoDevolvidos, 0) = 0 AND P.[DT_RETORNO] IS NOT NULL AND P.[DT_RETORNO] > P.[DT_RETORNO_PREVISTO])
+    OR (@NaoDevolvidos = 1 AND P.[DT_RETORNO] IS NULL AND P.[DT_RETORNO_PREVISTO] < GETDATE()))
+  AND (@DataInicio IS NULL OR P.[DT_RETORNO_PREVISTO] >= @DataInicio)
+  AND (@DataFim IS NULL OR P.[DT_RETORNO_PREVISTO] < DATEADD(day, 1, @DataFim))
+  AND (@CodigoUsuario IS NULL OR P.[Código Loja] IN (SELECT U.[Loja] FROM [loja_usuario] U WHERE U.[usuario] = @CodigoUsuario))
+ORDER BY C.[Nome Cliente], P.[ID_PEDIDO]
 GO
 CREATE PROCEDURE [Proc_Rel_91_PedidosOnline]
 @SelecaoEstadoInicio varchar(255) = NULL,
@@ -13085,18 +14406,68 @@ AS
 SELECT * FROM [Cartões Pagos]
 GO
 CREATE PROCEDURE [Procura_Cartoes_Pagos_Filtra_Grade]
-@CriterioBusca varchar(255) = NULL,
-@DigiteAqui decimal(18,4) = NULL,
-@p3 bit = NULL
+@CriterioBusca varchar(50) = NULL,
+@DigiteAqui varchar(100) = NULL,
+@Parcial bit = 0
 AS
+-- the paid cards found by the criterion the screen shows ("Nº Cartão", "Nome", "Telefone", "RG"); @Parcial: the text is a
+-- LIKE pattern (the screen wraps it in %), else the card number itself
 SELECT * FROM [Cartões Pagos]
+WHERE (@CriterioBusca = 'Nº Cartão' AND ((ISNULL(@Parcial, 0) = 0 AND [Cartão] = CONVERT(decimal(18,4), @DigiteAqui)) OR (@Parcial = 1 AND CONVERT(varchar(30), CONVERT(bigint, [Cartão])) LIKE @DigiteAqui)))
+   OR (@CriterioBusca = 'Nome' AND [Nome Cliente] LIKE @DigiteAqui)
+   OR (@CriterioBusca = 'Telefone' AND [Telefone] LIKE @DigiteAqui)
+   OR (@CriterioBusca = 'RG' AND [RG] LIKE @DigiteAqui)
+ORDER BY [Data Caixa] DESC, [Cartão]
 GO
 CREATE PROCEDURE [Produto_]
-@TipoTabela varchar(255) = NULL,
+@TipoTabela varchar(20) = NULL,
+@Codigo float = NULL,
 @Loja int = NULL,
-@Loja_Destino_Pedido varchar(255) = NULL
+@LojaDestino int = NULL,
+@Operador varchar(100) = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@Loja_Destino_Pedido IS NULL OR [Loja Destino Pedido] = @Loja_Destino_Pedido)
+-- copies one product's tax settings of one kind (@TipoTabela: PIS, Cofins or IPI) from store @Loja to store @LojaDestino,
+-- the copy the product register asks for under the name Produto_<kind>_Copia_Loja
+IF @TipoTabela = 'PIS'
+    UPDATE D SET D.[PIS] = O.[PIS], D.[PIS_valor] = O.[PIS_valor], D.[PIS_Tipo_Calculo] = O.[PIS_Tipo_Calculo], D.[CST_PIS] = O.[CST_PIS],
+      D.[PIS_Valor_Entrada] = O.[PIS_Valor_Entrada], D.[PIS_Per_Entrada] = O.[PIS_Per_Entrada], D.[PIS_Tipo_Calculo_Entrada] = O.[PIS_Tipo_Calculo_Entrada],
+      D.[CST_PIS_Entrada] = O.[CST_PIS_Entrada], D.[Operador] = @Operador, D.[Data Atualização] = GETDATE()
+    FROM [Estoque] D INNER JOIN [Estoque] O ON O.[Código Produto] = D.[Código Produto] AND O.[Loja] = @Loja
+    WHERE D.[Código Produto] = @Codigo AND D.[Loja] = @LojaDestino
+IF @TipoTabela = 'Cofins'
+    UPDATE D SET D.[COFINS] = O.[COFINS], D.[COFINS_VALOR] = O.[COFINS_VALOR], D.[COFINS_TIPO_CALCULO] = O.[COFINS_TIPO_CALCULO], D.[CST_COFINS] = O.[CST_COFINS],
+      D.[COFINS_Valor_Entrada] = O.[COFINS_Valor_Entrada], D.[COFINS_Per_Entrada] = O.[COFINS_Per_Entrada], D.[COFINS_Tipo_Calculo_Entrada] = O.[COFINS_Tipo_Calculo_Entrada],
+      D.[CST_COFINS_Entrada] = O.[CST_COFINS_Entrada], D.[Operador] = @Operador, D.[Data Atualização] = GETDATE()
+    FROM [Estoque] D INNER JOIN [Estoque] O ON O.[Código Produto] = D.[Código Produto] AND O.[Loja] = @Loja
+    WHERE D.[Código Produto] = @Codigo AND D.[Loja] = @LojaDestino
+IF @TipoTabela = 'IPI'
+    UPDATE D SET D.[IPI] = O.[IPI], D.[Operador] = @Operador, D.[Data Atualização] = GETDATE()
+    FROM [Estoque] D INNER JOIN [Estoque] O ON O.[Código Produto] = D.[Código Produto] AND O.[Loja] = @Loja
+    WHERE D.[Código Produto] = @Codigo AND D.[Loja] = @LojaDestino
+GO
+CREATE PROCEDURE [Produto_Cofins_Copia_Loja]
+@Codigo float = NULL,
+@Loja int = NULL,
+@LojaDestino int = NULL,
+@Operador varchar(100) = NULL
+AS
+EXEC [Produto_] 'Cofins', @Codigo, @Loja, @LojaDestino, @Operador
+GO
+CREATE PROCEDURE [Produto_IPI_Copia_Loja]
+@Codigo float = NULL,
+@Loja int = NULL,
+@LojaDestino int = NULL,
+@Operador varchar(100) = NULL
+AS
+EXEC [Produto_] 'IPI', @Codigo, @Loja, @LojaDestino, @Operador
+GO
+CREATE PROCEDURE [Produto_PIS_Copia_Loja]
+@Codigo float = NULL,
+@Loja int = NULL,
+@LojaDestino int = NULL,
+@Operador varchar(100) = NULL
+AS
+EXEC [Produto_] 'PIS', @Codigo, @Loja, @LojaDestino, @Operador
 GO
 CREATE PROCEDURE [Produto_COFINS_Seleciona]
 @Código int = NULL
@@ -13105,21 +14476,27 @@ SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
 GO
 CREATE PROCEDURE [Produto_Cortesia_Cliente_Inserir]
 @Código_Cliente int = NULL,
-@Loja_Cliente decimal(18,4) = NULL,
-@GetRowCellDisplayText varchar(255) = NULL,
-@GetRowCellDisplayText2 varchar(255) = NULL,
-@ConfigDataCaixa datetime = NULL,
-@p6 bit = NULL,
-@ConfigUsuarioNome varchar(255) = NULL
+@Loja_Cliente int = NULL,
+@Código_Produto float = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Data_Caixa datetime = NULL,
+@Entregue bit = NULL,
+@Operador varchar(100) = NULL
 AS
-INSERT INTO [Produto Cortesia Cliente] ([Código Cliente], [Loja Cliente]) VALUES (@Código_Cliente, @Loja_Cliente)
+INSERT INTO [Produto Cortesia Cliente] ([Código Cliente], [Loja Cliente], [Código Produto], [Quantidade], [Data Caixa], [Entregue], [Operador])
+VALUES (@Código_Cliente, @Loja_Cliente, @Código_Produto, @Quantidade, @Data_Caixa, @Entregue, @Operador)
 GO
 CREATE PROCEDURE [PRODUTO_IDENTIFICADORES_SELECT]
 @ID_PEDIDO int = NULL,
 @Loja int = NULL,
-@SEQITEM int = NULL
+@SEQ_ITEM_PEDIDO int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@ID_PEDIDO IS NULL OR [ID_PEDIDO] = @ID_PEDIDO) AND (@Loja IS NULL OR [Loja] = @Loja)
+SELECT CONVERT(int, pi.[ID_PEDIDO]) AS [ID_PEDIDO], pi.[Código Loja] AS [ID_LOJA], pi.[SEQ_ITEM_PEDIDO], pi.[Id_Identificacao] AS [ID_IDENTIFICACAO],
+       pi.[DT_RETORNO], n.[ID_IDENT], n.[COD_IDENT], n.[Código Produto], n.[DT_ATUALIZACAO]
+FROM [PEDIDOITEM_IDENTIFICADOR] pi
+LEFT JOIN [PRODUTO_NUMIDENT] n ON n.[ID_IDENT] = pi.[Id_Identificacao]
+WHERE pi.[ID_PEDIDO] = CONVERT(varchar(50), @ID_PEDIDO) AND pi.[Código Loja] = @Loja
+  AND (@SEQ_ITEM_PEDIDO IS NULL OR pi.[SEQ_ITEM_PEDIDO] = @SEQ_ITEM_PEDIDO)
 GO
 CREATE PROCEDURE [Produto_IPI_Seleciona]
 @Código int = NULL
@@ -13133,36 +14510,68 @@ DELETE FROM [PRODUTO_NUMIDENT] WHERE [ID_IDENT] = @ID_IDENT
 GO
 CREATE PROCEDURE [PRODUTO_NUMIDENT_INSERT]
 @Loja int = NULL,
-@CodProd decimal(18,4) = NULL,
-@CodIdentificador varchar(255) = NULL,
-@ConfigUsuarioNome varchar(255) = NULL
+@COD_PRODUTO float = NULL,
+@COD_IDENT int = NULL,
+@OPERADOR varchar(100) = NULL
 AS
-INSERT INTO [PRODUTO_NUMIDENT] ([Loja]) VALUES (@Loja)
+DECLARE @ID int
+SELECT @ID = ISNULL(MAX([ID_IDENT]), 0) + 1 FROM [PRODUTO_NUMIDENT]
+INSERT INTO [PRODUTO_NUMIDENT] ([ID_IDENT], [Loja], [Código Produto], [COD_IDENT], [COD_STATUS], [OPERADOR], [DT_ATUALIZACAO])
+VALUES (@ID, @Loja, @COD_PRODUTO, @COD_IDENT, 0, @OPERADOR, GETDATE())
 GO
 CREATE PROCEDURE [PRODUTO_NUMIDENT_MULTISELECT]
-@Loja int = NULL,
+@COD_LOJA int = NULL,
 @COD_PRODUTO float = NULL,
 @COD_IDENT int = NULL,
-@ID_PEDIDO varchar(255) = NULL,
-@DESC_PRODUTO varchar(255) = NULL,
-@GRUPO varchar(255) = NULL,
-@SUBGRUPO varchar(255) = NULL,
+@ID_PEDIDO int = NULL,
+@DESC_PRODUTO varchar(100) = NULL,
+@GRUPO varchar(100) = NULL,
+@SUBGRUPO varchar(100) = NULL,
 @COD_STATUS int = NULL
 AS
-SELECT * FROM [PRODUTO_NUMIDENT] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@COD_PRODUTO IS NULL OR [Código Produto] = @COD_PRODUTO) AND (@COD_IDENT IS NULL OR [COD_IDENT] = @COD_IDENT) AND (@COD_STATUS IS NULL OR [COD_STATUS] = @COD_STATUS)
+SELECT CONVERT(bit, 0) AS [MARCAR], n.[ID_IDENT], n.[COD_STATUS], n.[Código Produto], e.[Grupo], e.[Subgrupo], e.[Nome Produto], n.[COD_IDENT],
+       CASE n.[COD_STATUS] WHEN 0 THEN 'Disponível' WHEN 1 THEN 'Em trânsito' WHEN 2 THEN 'Em higienização' WHEN 3 THEN 'Em manutenção' WHEN 4 THEN 'Inativo' END AS [DES_STATUS],
+       n.[DT_ATUALIZACAO]
+FROM [PRODUTO_NUMIDENT] n
+LEFT JOIN [Estoque] e ON e.[Código Produto] = n.[Código Produto] AND e.[Loja] = n.[Loja]
+WHERE n.[Loja] = @COD_LOJA
+  AND (@COD_PRODUTO IS NULL OR n.[Código Produto] = @COD_PRODUTO)
+  AND (@COD_IDENT IS NULL OR n.[COD_IDENT] = @COD_IDENT)
+  AND (@ID_PEDIDO IS NULL OR EXISTS (SELECT 1 FROM [PEDIDOITEM_IDENTIFICADOR] pi WHERE pi.[Id_Identificacao] = n.[ID_IDENT] AND pi.[ID_PEDIDO] = CONVERT(varchar(50), @ID_PEDIDO)))
+  AND (@DESC_PRODUTO IS NULL OR e.[Nome Produto] LIKE '%' + @DESC_PRODUTO + '%')
+  AND (@GRUPO IS NULL OR e.[Grupo] LIKE '%' + @GRUPO + '%')
+  AND (@SUBGRUPO IS NULL OR e.[Subgrupo] LIKE '%' + @SUBGRUPO + '%')
+  AND (@COD_STATUS IS NULL OR n.[COD_STATUS] = @COD_STATUS)
+ORDER BY n.[Código Produto], n.[COD_IDENT]
 GO
 CREATE PROCEDURE [PRODUTO_NUMIDENT_SELECT]
-@Loja int = NULL,
+@COD_LOJA int = NULL,
 @COD_PRODUTO float = NULL,
 @COD_IDENT int = NULL,
-@IDENTICO varchar(255) = NULL
+@IDENTICO bit = NULL
 AS
-SELECT * FROM [PRODUTO_NUMIDENT] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@COD_PRODUTO IS NULL OR [Código Produto] = @COD_PRODUTO) AND (@COD_IDENT IS NULL OR [COD_IDENT] = @COD_IDENT)
+-- @IDENTICO = 1 asks for the identifier of that very code only, even when no product is given
+SELECT n.[ID_IDENT], n.[COD_STATUS], n.[COD_IDENT], n.[Código Produto], n.[DT_ATUALIZACAO],
+       CASE n.[COD_STATUS] WHEN 0 THEN 'Disponível' WHEN 1 THEN 'Em trânsito' WHEN 2 THEN 'Em higienização' WHEN 3 THEN 'Em manutenção' WHEN 4 THEN 'Inativo' END AS [DES_STATUS]
+FROM [PRODUTO_NUMIDENT] n
+WHERE n.[Loja] = @COD_LOJA
+  AND (@COD_PRODUTO IS NULL OR n.[Código Produto] = @COD_PRODUTO)
+  AND ((ISNULL(@IDENTICO, 0) = 0 AND (@COD_IDENT IS NULL OR n.[COD_IDENT] = @COD_IDENT))
+    OR (ISNULL(@IDENTICO, 0) = 1 AND n.[COD_IDENT] = @COD_IDENT))
+ORDER BY n.[COD_IDENT]
 GO
 CREATE PROCEDURE [Produto_PIS_COFINS_Copiar_Multiplos]
-@Operador varchar(255) = NULL
+@Operador varchar(100) = NULL
 AS
-SELECT * FROM [Produto]
+-- when several PIS/COFINS settings per product are switched on, each product's own setting becomes its first entry
+INSERT INTO [EstoquePIS] ([Guid], [LOJA], [Código Produto], [CST_PIS], [PIS], [PIS_valor], [PIS_Tipo_Calculo], [DataInclusao], [OperadorInclusao])
+SELECT CONVERT(varchar(50), NEWID()), E.[Loja], E.[Código Produto], E.[CST_PIS], E.[PIS], E.[PIS_valor], E.[PIS_Tipo_Calculo], GETDATE(), @Operador
+FROM [Estoque] E
+WHERE NOT EXISTS (SELECT 1 FROM [EstoquePIS] P WHERE P.[LOJA] = E.[Loja] AND P.[Código Produto] = E.[Código Produto] AND P.[DataExclusao] IS NULL)
+INSERT INTO [EstoqueCOFINS] ([Guid], [LOJA], [Código Produto], [CST_COFINS], [COFINS], [COFINS_VALOR], [COFINS_TIPO_CALCULO], [DataInclusao], [OperadorInclusao])
+SELECT CONVERT(varchar(50), NEWID()), E.[Loja], E.[Código Produto], E.[CST_COFINS], E.[COFINS], E.[COFINS_VALOR], E.[COFINS_TIPO_CALCULO], GETDATE(), @Operador
+FROM [Estoque] E
+WHERE NOT EXISTS (SELECT 1 FROM [EstoqueCOFINS] C WHERE C.[LOJA] = E.[Loja] AND C.[Código Produto] = E.[Código Produto] AND C.[DataExclusao] IS NULL)
 GO
 CREATE PROCEDURE [Produto_PIS_Seleciona]
 @Código int = NULL
@@ -13173,21 +14582,27 @@ CREATE PROCEDURE [Produto_Seleciona_Dados]
 @arzCodigo decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT *, [Pesável] AS [Pesavel] FROM [Estoque] WHERE [Código Produto] = @arzCodigo AND (@Loja IS NULL OR [Loja] = @Loja)
+-- with the scale flag under the name the sale reads, and the happy hour's "one product only" flag
+-- of the product as a parent (the happy hour screen reads it)
+SELECT E.*, E.[Pesável] AS [Pesavel], (SELECT TOP 1 H.[SomenteUmProduto] FROM [ProdutoHappyHour] H WHERE H.[CodProdutoPai] = E.[Código Produto] AND H.[CodLoja] = E.[Loja]) AS [somenteumproduto]
+FROM [Estoque] E WHERE E.[Código Produto] = @arzCodigo AND (@Loja IS NULL OR E.[Loja] = @Loja)
 GO
 CREATE PROCEDURE [Produto_Seleciona_Dados_Venda]
 @Codigo_Produto_1 float = NULL,
 @Loja_2 int = NULL,
-@IncluirAdicional varchar(255) = NULL
+@IncluirAdicional bit = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Codigo_Produto_1 IS NULL OR [Código Produto] = @Codigo_Produto_1) AND (@Loja_2 IS NULL OR [Loja] = @Loja_2)
+-- unused: @IncluirAdicional (the product's row always carries its add-on limits, which the online orders ask for with it)
+SELECT * FROM [Estoque] WHERE [Código Produto] = @Codigo_Produto_1 AND [Loja] = @Loja_2
 GO
 CREATE PROCEDURE [Produto_Seleciona_Observacao]
-@mEsa decimal(18,4) = NULL,
-@ItemCondimentoQuer decimal(18,4) = NULL,
+@Mesa int = NULL,
+@Contador_Inteiros int = NULL,
 @Código_Produto float = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto)
+-- the note typed for one item of a table (its counter and product)
+SELECT [Observação], [Código Produto], [Contador Inteiros] FROM [Movimentação]
+WHERE [MESA] = @Mesa AND [Contador Inteiros] = @Contador_Inteiros AND [Código Produto] = @Código_Produto
 GO
 CREATE PROCEDURE [ProdutoHappyHour_Delete]
 @CodProdutoPai int = NULL,
@@ -13217,16 +14632,28 @@ AS
 INSERT INTO [ProdutoHappyHour] ([CodProdutoPai], [Abate Produto Happy Hour], [CodLoja], [SegundaFeira], [TercaFeira], [QuartaFeira], [QuintaFeira], [SextaFeira], [Sabado], [Domingo], [Promo Data Inicio], [DataTermino], [PrecoDesconto], [DescontoEmPercentual], [SomenteUmProduto], [LancarProximoPedido]) VALUES (@CodProdutoPai, @CodProdutoHappyHour, @CodLoja, @SegundaFeira, @TercaFeira, @QuartaFeira, @QuintaFeira, @SextaFeira, @Sabado, @Domingo, @DataInicio, @DataTermino, @PrecoDesconto, @DescontoEmPercentual, @SomenteUmProduto, @LancarProximoPedido)
 GO
 CREATE PROCEDURE [ProdutoHappyHour_Select]
-@Codigo decimal(18,4) = NULL
+@Codigo int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [ProdutoHappyHour]
+-- the happy-hour products of a product, for its register's grid
+SELECT H.[CodProdutoHappyHour] AS [CodigoProduto], E.[Nome Produto] AS [NomeProduto], H.[DataInicio], H.[DataTermino], H.*
+FROM [ProdutoHappyHour] H
+LEFT JOIN [Estoque] E ON E.[Código Produto] = H.[CodProdutoHappyHour] AND E.[Loja] = H.[CodLoja]
+WHERE H.[CodProdutoPai] = @Codigo AND H.[CodLoja] = @Loja
 GO
 CREATE PROCEDURE [ProdutoHappyHour_SelectALL]
 @CodProdutoPai int = NULL,
-@CodProdutoHappyHour varchar(255) = NULL,
+@CodProdutoHappyHour int = NULL,
 @CodLoja int = NULL
 AS
-SELECT * FROM [ProdutoHappyHour]
+-- a product's happy-hour products and their conditions (all of them, or the one of @CodProdutoHappyHour)
+SELECT H.[CodProdutoPai], H.[CodProdutoHappyHour], E.[Nome Produto] AS [NomeProduto], E.[Grupo], E.[Subgrupo] AS [SubGrupo], H.[CodLoja],
+  H.[SegundaFeira], H.[TercaFeira], H.[QuartaFeira], H.[QuintaFeira], H.[SextaFeira], H.[Sabado], H.[Domingo],
+  H.[DataInicio], H.[HoraInicio], H.[DataTermino], H.[HoraTermino], H.[PrecoDesconto], H.[DescontoEmPercentual], H.[SomenteUmProduto], H.[LancarProximoPedido]
+FROM [ProdutoHappyHour] H
+LEFT JOIN [Estoque] E ON E.[Código Produto] = H.[CodProdutoHappyHour] AND E.[Loja] = H.[CodLoja]
+WHERE H.[CodProdutoPai] = @CodProdutoPai AND H.[CodLoja] = @CodLoja
+  AND (@CodProdutoHappyHour IS NULL OR H.[CodProdutoHappyHour] = @CodProdutoHappyHour)
 GO
 CREATE PROCEDURE [Produtos_Carrega_CFOP]
 @Codigo varchar(20) = '0',
@@ -13299,10 +14726,15 @@ AS
 SELECT [Código CST], [Nome CST] FROM [CST PIS ENTRADA] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Código CST] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Nome CST] LIKE '%' + @Filtro + '%') ORDER BY [Código CST]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Estoque_Auxiliar]
-@Produto varchar(255) = NULL,
+@Produto float = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the product's rows in the store's other stock rooms, with each room's name
+SELECT A.[Código Estoque], ISNULL(C.[Nome Estoque], A.[Nome Estoque]) AS [Nome Estoque], A.[Código Produto], A.[Quantidade Estoque], A.[Preço Compra], A.[Valor], A.[Data Atualização], A.[Operador], A.[Loja]
+FROM [Estoque Auxiliar] A
+LEFT JOIN [Estoque Cadastro] C ON C.[Código Estoque] = A.[Código Estoque] AND C.[Loja] = A.[Loja] AND C.[Código Produto] IS NULL
+WHERE A.[Código Produto] = @Produto AND A.[Loja] = @Loja
+ORDER BY A.[Código Estoque]
 GO
 CREATE PROCEDURE [Produtos_Carrega_Grade]
 @Loja int = NULL
@@ -13397,63 +14829,82 @@ AS
 SELECT [Código Produto] FROM [Produtos Desconto] WHERE [Código Desconto] = @CodigoDesconto AND [Código Produto] = @CodigoProduto
 GO
 CREATE PROCEDURE [Produtos_Inserir_Cancelamento]
-@Mesa decimal(18,4) = NULL,
-@Garçom decimal(18,4) = NULL,
+@Mesa int = NULL,
+@Garçom int = NULL,
 @Código_Produto float = NULL,
-@Nome_Produto varchar(255) = NULL,
+@Nome_Produto varchar(100) = NULL,
 @Quantidade decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @Data_Hora_Venda datetime = NULL,
-@Comanda varchar(255) = NULL,
-@Situação varchar(255) = NULL,
+@Comanda int = NULL,
+@Situação varchar(100) = NULL,
 @Impresso bit = NULL,
-@Local_Impressão varchar(255) = NULL,
+@Local_Impressão varchar(100) = NULL,
 @Observação varchar(255) = NULL,
-@Período varchar(255) = NULL,
-@Operador varchar(255) = NULL,
+@Período varchar(100) = NULL,
+@Operador varchar(100) = NULL,
 @Motivo varchar(255) = NULL,
 @Loja int = NULL,
-@SequenciaMesa decimal(18,4) = NULL,
+@SequenciaMesa int = NULL,
 @DataHoraExclusao datetime = NULL,
 @Data_Caixa datetime = NULL,
-@Cupom varchar(255) = NULL,
+@Cupom int = NULL,
 @TableLocal bit = NULL,
-@ItemCupom decimal(18,4) = NULL,
-@descontoSocioTorcedor decimal(18,4) = NULL,
-@GuidVenda varchar(255) = NULL,
-@null varchar(255) = NULL,
-@GuidNfe varchar(255) = NULL,
-@NumeroSerieECF varchar(255) = NULL,
-@COO varchar(255) = NULL
+@ItemCupom int = NULL,
+@SocioTorcedor bit = NULL,
+@GuidVenda varchar(50) = NULL,
+@GuidNfe varchar(50) = NULL,
+@NumeroSerieECF varchar(100) = NULL,
+@COO int = NULL
 AS
-INSERT INTO [Produto] ([Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Data/Hora Venda], [Comanda], [Situação], [Impresso], [Local Impressão], [Observação], [Período], [Operador], [Loja], [Data Caixa], [Cupom], [descontoSocioTorcedor], [GuidVenda], [GuidNfe], [COO]) VALUES (@Garçom, @Código_Produto, @Nome_Produto, @Quantidade, @Preço, @Data_Hora_Venda, @Comanda, @Situação, @Impresso, @Local_Impressão, @Observação, @Período, @Operador, @Loja, @Data_Caixa, @Cupom, @descontoSocioTorcedor, @GuidVenda, @GuidNfe, @COO)
+-- an item cancelled from a table; on a till working on its own database (@TableLocal) it goes to the local list, which the closing carries over
+IF @TableLocal = 1
+    INSERT INTO [Pedidos Cancelados Local] ([Mesa], [Garçom], [CÓDIGO PRODUTO], [Nome Produto], [Quantidade], [Preço], [Data/Hora Venda], [Comanda], [Situação], [Impresso], [Local Impressão], [Observação], [Período], [Operador], [Motivo], [Loja], [Numero Sequencia], [Data/Hora Exclusão], [Data Caixa], [Nº Cupom], [Item Cupom], [Socio Torcedor], [GuidVenda], [GuidNfe], [Nº Serie ECF], [COO])
+    VALUES (@Mesa, @Garçom, @Código_Produto, @Nome_Produto, @Quantidade, @Preço, @Data_Hora_Venda, @Comanda, @Situação, @Impresso, @Local_Impressão, @Observação, @Período, @Operador, @Motivo, @Loja, @SequenciaMesa, @DataHoraExclusao, @Data_Caixa, @Cupom, @ItemCupom, @SocioTorcedor, @GuidVenda, @GuidNfe, @NumeroSerieECF, @COO)
+ELSE
+    INSERT INTO [Pedidos Cancelados] ([Mesa], [Garçom], [CÓDIGO PRODUTO], [Nome Produto], [Quantidade], [Preço], [Data/Hora Venda], [Comanda], [Situação], [Impresso], [Local Impressão], [Observação], [Período], [Operador], [Motivo], [Loja], [Numero Sequencia], [Data/Hora Exclusão], [Data Caixa], [Nº Cupom], [Item Cupom], [Socio Torcedor], [GuidVenda], [GuidNfe], [Nº Serie ECF], [COO])
+    VALUES (@Mesa, @Garçom, @Código_Produto, @Nome_Produto, @Quantidade, @Preço, @Data_Hora_Venda, @Comanda, @Situação, @Impresso, @Local_Impressão, @Observação, @Período, @Operador, @Motivo, @Loja, @SequenciaMesa, @DataHoraExclusao, @Data_Caixa, @Cupom, @ItemCupom, @SocioTorcedor, @GuidVenda, @GuidNfe, @NumeroSerieECF, @COO)
 GO
 CREATE PROCEDURE [Produtos_Insert_Cancelamento_ECF]
-@arzMesa decimal(18,4) = NULL,
-@Código int = NULL,
-@Produto varchar(255) = NULL,
+@Mesa int = NULL,
+@Código float = NULL,
+@Produto varchar(100) = NULL,
 @Quantidade decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @HoraExclusao datetime = NULL,
 @Delivery bit = NULL,
 @Nº_Cupom_Entrega int = NULL,
-@GuidVenda varchar(255) = NULL
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [Produto] ([Código], [Produto], [Quantidade], [Preço], [Nº Cupom Entrega], [GuidVenda]) VALUES (@Código, @Produto, @Quantidade, @Preço, @Nº_Cupom_Entrega, @GuidVenda)
+-- an item cancelled on the fiscal printer's open receipt of a table (or a delivery's receipt)
+INSERT INTO [Pedidos Cancelados ECF] ([Mesa], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Data/Hora], [Delivery], [Nº Cupom Entrega], [guidVenda])
+VALUES (@Mesa, @Código, @Produto, @Quantidade, @Preço, @HoraExclusao, @Delivery, @Nº_Cupom_Entrega, @GuidVenda)
 GO
 CREATE PROCEDURE [Produtos_Pesquisa_Numerica]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(50) = NULL,
 @BuscaRapida decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the store's products whose code, stock or sale price (the criterion the screen shows) is the number typed
+SELECT * FROM [Estoque]
+WHERE [Loja] = @Loja
+  AND ((@Pesquisa = 'Código' AND [Código Produto] = @BuscaRapida)
+    OR (@Pesquisa = 'Estoque' AND [Quantidade Estoque] = @BuscaRapida)
+    OR (@Pesquisa = 'Preço Venda' AND [Preço Venda] = @BuscaRapida))
+ORDER BY [Nome Produto]
 GO
 CREATE PROCEDURE [Produtos_Pesquisa_Texto]
-@Pesquisa varchar(255) = NULL,
+@Pesquisa varchar(50) = NULL,
 @BuscaRapida varchar(255) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the store's products whose name, group or subgroup (the criterion the screen shows) is like the text typed
+SELECT * FROM [Estoque]
+WHERE [Loja] = @Loja
+  AND ((@Pesquisa = 'Nome Produto' AND [Nome Produto] LIKE @BuscaRapida)
+    OR (@Pesquisa = 'Grupo' AND [Grupo] LIKE @BuscaRapida)
+    OR (@Pesquisa = 'Subgrupo' AND [Subgrupo] LIKE @BuscaRapida))
+ORDER BY [Nome Produto]
 GO
 CREATE PROCEDURE [Produtos_Seleciona_Registro]
 @Código int = NULL,
@@ -13591,165 +15042,160 @@ CREATE PROCEDURE [Recebimento_Inserir_Composicoes]
 @TbProduto bit = NULL,
 @GuidVendaGravar varchar(50) = NULL
 AS
-INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Unidade], [Grupo], [SubGrupo], [Preço Venda], [Fornecedor], [Período], [Loja], [Contador Inteiros], [Local Impressão], [Data Caixa], [Produto Composto], [Imposto], [Tributo], [Preço Compra], [Pesável], [Dividido por], [Composição], [GuidVenda]) VALUES (@Código_Produto, @Nome_Produto, @Quantidade, @Unidade, @Grupo, @Subgrupo, @Preço_Venda, @Fornecedor, @Período, @Loja, @Contador_Inteiros, @Local_Impressão, @Data_Caixa, @Produto_Composto, @Imposto, @Tributo, @Preço_Compra, @Pesável, @Dividido_por, 1, @GuidVendaGravar)
+-- a part of a composed product sold: a sale row of the part, in the sales ([Produto]) or, on a till working alone
+-- (@TbProduto 0), in its local list; the caller builds it with the product register's procedure's argument list:
+-- unused: @Grupo_Venda @Código @Fora_de_Linha @Texto_14 @Exibir_Sob_Pedido @Vendido_Por_Kg @Custo_Por_Kg @Custo_Por_Kg_2 @Cadastro_Completo (register fields, sent blank or fixed for every part, that a sale row has no place for)
+-- unused: @Zerado @Texto_24 @Posição_Lista @Texto_27 @Teclado @Posição @Posição_2 @Tipo_Custo @Tributo_2 (likewise)
+-- unused: @ICMS @ISS @PIS @COFINS @IPI @II @IPI_Incluso @COFINS_Incluso (the register's tax flags, always sent as 0)
+IF ISNULL(@TbProduto, 1) = 1
+    INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Unidade], [Grupo], [SubGrupo], [Preço Venda], [Fornecedor], [Período], [Loja], [Contador Inteiros], [Local Impressão], [Data Caixa], [Produto Composto], [Imposto], [Tributo], [Preço Compra], [Pesável], [Dividido por], [Não Exibir no Cardápio], [Composição], [GuidVenda])
+    VALUES (@Código_Produto, @Nome_Produto, @Quantidade, @Unidade, @Grupo, @Subgrupo, @Preço_Venda, @Fornecedor, @Período, @Loja, @Contador_Inteiros, @Local_Impressão, @Data_Caixa, @Produto_Composto, @Imposto, @Tributo, @Preço_Compra, @Pesável, @Dividido_por, @Não_Exibir_no_Cardápio, 1, @GuidVendaGravar)
+ELSE
+    INSERT INTO [Produto Local] ([Código Produto], [Nome Produto], [Quantidade], [Unidade], [Grupo], [SubGrupo], [Preço Venda], [Fornecedor], [Período], [Loja], [Contador Inteiros], [Local Impressão], [Data Caixa], [Produto Composto], [Imposto], [Tributo], [Preço Compra], [Pesável], [Dividido por], [Não Exibir no Cardápio], [Composição], [GuidVenda])
+    VALUES (@Código_Produto, @Nome_Produto, @Quantidade, @Unidade, @Grupo, @Subgrupo, @Preço_Venda, @Fornecedor, @Período, @Loja, @Contador_Inteiros, @Local_Impressão, @Data_Caixa, @Produto_Composto, @Imposto, @Tributo, @Preço_Compra, @Pesável, @Dividido_por, @Não_Exibir_no_Cardápio, 1, @GuidVendaGravar)
 GO
 CREATE PROCEDURE [Recebimento_Inserir_Produto]
-@consultaCupom varchar(255) = NULL,
-@Nullo varchar(255) = NULL,
-@RsProd varchar(255) = NULL,
-@Operador varchar(255) = NULL,
-@p5 decimal(18,4) = NULL,
-@RsProd2 varchar(255) = NULL,
-@Nullo2 varchar(255) = NULL,
-@RsProd3 varchar(255) = NULL,
-@Nullo3 varchar(255) = NULL,
-@RsProd4 varchar(255) = NULL,
-@Nullo4 varchar(255) = NULL,
-@RsProd5 varchar(255) = NULL,
-@p13 decimal(18,4) = NULL,
-@RsProd6 varchar(255) = NULL,
-@Nullo5 varchar(255) = NULL,
-@RsProd7 varchar(255) = NULL,
-@Cupom varchar(255) = NULL,
-@Período varchar(255) = NULL,
+@Código_Produto float = NULL,
+@Nome_Produto varchar(100) = NULL,
+@Operador varchar(100) = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Unidade varchar(100) = NULL,
+@Grupo varchar(100) = NULL,
+@Subgrupo varchar(100) = NULL,
+@Preço decimal(18,4) = NULL,
+@Fornecedor varchar(100) = NULL,
+@Nº_Cupom int = NULL,
+@Período varchar(100) = NULL,
 @Loja int = NULL,
-@p20 bit = NULL,
-@Nullo6 varchar(255) = NULL,
-@p22 bit = NULL,
-@RsProd8 varchar(255) = NULL,
+@Composição bit = NULL,
+@Observação varchar(255) = NULL,
+@Não_Exibir_no_Cardápio bit = NULL,
 @Entrega bit = NULL,
-@Balcao bit = NULL,
-@Nullo7 varchar(255) = NULL,
-@Caixa int = NULL,
-@p28 bit = NULL,
-@i decimal(18,4) = NULL,
-@RsProd9 varchar(255) = NULL,
-@Nullo8 varchar(255) = NULL,
-@RsProd10 varchar(255) = NULL,
-@p33 bit = NULL,
-@RsProd11 varchar(255) = NULL,
-@HrStr varchar(255) = NULL,
-@Caixa2 datetime = NULL,
-@Nullo9 varchar(255) = NULL,
-@RsProd12 varchar(255) = NULL,
-@TelaVenda varchar(255) = NULL,
-@p40 bit = NULL,
-@RsProd13 varchar(255) = NULL,
-@Nullo10 decimal(18,4) = NULL,
-@p43 decimal(18,4) = NULL,
-@p44 decimal(18,4) = NULL,
-@p45 decimal(18,4) = NULL,
-@RsProd14 varchar(255) = NULL,
-@Nullo11 varchar(255) = NULL,
-@RsProd15 varchar(255) = NULL,
-@p49 decimal(18,4) = NULL,
-@p50 decimal(18,4) = NULL,
-@RsProd16 varchar(255) = NULL,
-@p52 bit = NULL,
-@RsProd17 varchar(255) = NULL,
-@p54 decimal(18,4) = NULL,
-@RsProd18 varchar(255) = NULL,
-@p56 decimal(18,4) = NULL,
-@p57 bit = NULL,
-@p58 bit = NULL,
-@p59 bit = NULL,
-@p60 bit = NULL,
-@p61 bit = NULL,
-@p62 bit = NULL,
-@p63 bit = NULL,
-@p64 bit = NULL,
-@HrStr2 datetime = NULL,
-@p66 datetime = NULL,
-@Nullo12 decimal(18,4) = NULL,
-@Nullo13 varchar(255) = NULL,
-@Nullo14 varchar(255) = NULL,
-@Nullo15 varchar(255) = NULL,
-@Nullo16 decimal(18,4) = NULL,
-@p72 datetime = NULL,
-@Nullo17 varchar(255) = NULL,
-@Nullo18 decimal(18,4) = NULL,
-@p75 bit = NULL,
-@p76 decimal(18,4) = NULL,
-@Nullo19 decimal(18,4) = NULL,
-@Nullo20 decimal(18,4) = NULL,
-@Nullo21 decimal(18,4) = NULL,
-@MovDay datetime = NULL,
-@p81 bit = NULL,
-@expLive bit = NULL,
-@p83 decimal(18,4) = NULL,
-@p84 decimal(18,4) = NULL,
-@p85 varchar(255) = NULL,
-@RsProd19 varchar(255) = NULL,
-@p87 varchar(255) = NULL,
-@RsProd20 varchar(255) = NULL,
-@p89 decimal(18,4) = NULL,
-@RsProd21 varchar(255) = NULL,
-@p91 decimal(18,4) = NULL,
-@RsProd22 varchar(255) = NULL,
-@p93 varchar(255) = NULL,
-@RsProd23 varchar(255) = NULL,
-@p95 varchar(255) = NULL,
-@RsProd24 varchar(255) = NULL,
-@p97 varchar(255) = NULL,
-@RsProd25 varchar(255) = NULL,
-@p99 decimal(18,4) = NULL,
-@RsProd26 varchar(255) = NULL,
-@p101 decimal(18,4) = NULL,
-@RsProd27 varchar(255) = NULL,
-@p103 decimal(18,4) = NULL,
-@RsProd28 varchar(255) = NULL,
-@x01consultaCupom varchar(255) = NULL,
-@x01GlobaisSetores varchar(255) = NULL,
-@null varchar(255) = NULL,
-@null2 varchar(255) = NULL,
-@p109 bit = NULL,
-@null3 varchar(255) = NULL,
-@null4 varchar(255) = NULL,
-@ProdutoHappyHour varchar(255) = NULL,
-@p113 decimal(18,4) = NULL,
-@p114 decimal(18,4) = NULL,
-@GuidVenda varchar(255) = NULL,
-@ValorPIS varchar(255) = NULL,
-@ValorCOFINS varchar(255) = NULL,
-@BaseCalculoPIS varchar(255) = NULL,
-@BaseCalculoCOFINS varchar(255) = NULL,
-@ValorICMS varchar(255) = NULL,
-@BaseCalculoICMS varchar(255) = NULL,
-@ValorUnitario varchar(255) = NULL,
-@Valor_Líquido decimal(18,4) = NULL,
-@Nothing varchar(255) = NULL,
-@RsProd29 varchar(255) = NULL,
-@Nothing2 varchar(255) = NULL,
-@cstIt varchar(255) = NULL,
-@RsProd30 varchar(255) = NULL,
-@Nothing3 varchar(255) = NULL,
-@cfopIt varchar(255) = NULL,
-@RsProd31 varchar(255) = NULL,
-@RsProd32 varchar(255) = NULL,
-@RsProd33 varchar(255) = NULL
+@Balcão bit = NULL,
+@Garçom decimal(18,4) = NULL,
+@Nº_Caixa int = NULL,
+@Baixa_de_Estoque bit = NULL,
+@Contador_Inteiros int = NULL,
+@Local_Impressão varchar(100) = NULL,
+@Cobrar_Serviço bit = NULL,
+@Hora decimal(18,4) = NULL,
+@Data_Caixa datetime = NULL,
+@Nº_Terminal int = NULL,
+@Tela_Venda varchar(100) = NULL,
+@Produto_Composto bit = NULL,
+@Código_Cliente int = NULL,
+@Promotor varchar(100) = NULL,
+@Créditos decimal(18,4) = NULL,
+@Imposto decimal(18,4) = NULL,
+@Tributo varchar(100) = NULL,
+@COO varchar(100) = NULL,
+@Preço_Compra decimal(18,4) = NULL,
+@Pesável varchar(100) = NULL,
+@Dividido_por varchar(100) = NULL,
+@Pontos varchar(100) = NULL,
+@Vários_Cartões bit = NULL,
+@Cortesia bit = NULL,
+@Dinheiro bit = NULL,
+@Cheque bit = NULL,
+@Cartão bit = NULL,
+@Ticket bit = NULL,
+@Contra_Vale bit = NULL,
+@Pendura bit = NULL,
+@Data_Operação datetime = NULL,
+@Data_Hora_Venda datetime = NULL,
+@Loja_Cliente decimal(18,4) = NULL,
+@Operador_Venda varchar(100) = NULL,
+@CPF_CNPJ_Consumidor varchar(20) = NULL,
+@Serie_Fiscal varchar(100) = NULL,
+@Nº_do_ECF int = NULL,
+@Data_Venda datetime = NULL,
+@Nº_NFD varchar(100) = NULL,
+@Código_FLDE int = NULL,
+@Cupom_Dividido bit = NULL,
+@Nº_Cupom_Anterior int = NULL,
+@Nº_NF varchar(100) = NULL,
+@Serie_NF varchar(10) = NULL,
+@Subserie_NF varchar(10) = NULL,
+@Data_Movimento datetime = NULL,
+@Um_Terço bit = NULL,
+@Exportado_Live bit = NULL,
+@Código_Adicional int = NULL,
+@Impresso bit = NULL,
+@CST_PIS varchar(100) = NULL,
+@PIS_Tipo_Calculo varchar(100) = NULL,
+@PIS_valor decimal(18,4) = NULL,
+@PIS decimal(18,4) = NULL,
+@TIPO_ITEM varchar(100) = NULL,
+@CST_COFINS varchar(100) = NULL,
+@COFINS_Tipo_Calculo varchar(100) = NULL,
+@COFINS_valor decimal(18,4) = NULL,
+@COFINS decimal(18,4) = NULL,
+@PER_REDUCAO_BC_ICMS decimal(18,4) = NULL,
+@Setor varchar(100) = NULL,
+@GuidNfe varchar(50) = NULL,
+@Código_Fornecedor int = NULL,
+@ProdutoHappyHour varchar(100) = NULL,
+@NFCe bit = NULL,
+@GuidVenda varchar(50) = NULL,
+@ValorPIS decimal(18,4) = NULL,
+@ValorCOFINS decimal(18,4) = NULL,
+@BaseCalculoPIS decimal(18,4) = NULL,
+@BaseCalculoCOFINS decimal(18,4) = NULL,
+@ValorICMS decimal(18,4) = NULL,
+@BaseCalculoICMS decimal(18,4) = NULL,
+@ValorUnitario decimal(18,4) = NULL,
+@ValorLiquido decimal(18,4) = NULL,
+@CSOSN varchar(10) = NULL,
+@CST varchar(100) = NULL,
+@CFOP varchar(100) = NULL,
+@Acrescimo decimal(18,4) = NULL,
+@Desconto decimal(18,4) = NULL,
+@OfertaFidelidadeWeb bit = NULL,
+@CodigoAgenteTuristico int = NULL,
+@SAT bit = NULL
 AS
-INSERT INTO [Recebimentos] ([Operador], [Período], [Loja], [Caixa], [Valor Líquido]) VALUES (@Operador, @Período, @Loja, @Caixa, @Valor_Líquido)
+-- one item of a bill being paid, written to the sales with the payment, fiscal document and taxes it was closed with
+INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Operador], [Quantidade], [Unidade], [Grupo], [SubGrupo], [Preço], [Fornecedor], [Nº Cupom], [Período], [Loja], [Composição], [Observação], [Não Exibir no Cardápio], [Entrega], [Balcão], [Garçom], [Nº Caixa], [Baixa de Estoque], [Contador Inteiros], [Local Impressão], [Cobrar Serviço], [Hora], [Data Caixa], [Nº Terminal], [Tela Venda], [Produto Composto], [Código Cliente], [Promotor], [Créditos], [Imposto], [Tributo], [COO], [Preço Compra], [Pesável], [Dividido por], [Pontos], [Vários Cartões], [Cortesia], [Dinheiro], [Cheque], [Cartão], [Ticket], [Contra Vale], [Pendura], [Data Operação], [Data/Hora Venda], [Loja Cliente], [Operador Venda], [CPF ou CNPJ Consumidor], [Serie Fiscal], [Nº do ECF], [Data Venda], [Nº NFD], [Código FLDE], [Cupom Dividido], [Nº Cupom Anterior], [Nº NF], [Serie NF], [Subserie NF], [Data Movimento], [1/3], [Exportado Live], [Código Adicional], [Impresso], [CST_PIS], [PIS_Tipo_Calculo], [PIS_valor], [PIS], [TIPO_ITEM], [CST_COFINS], [COFINS_Tipo_Calculo], [COFINS_valor], [COFINS], [PER_REDUCAO_BC_ICMS], [Setor], [GuidNfe], [Código Fornecedor], [ProdutoHappyHour], [NFCe], [GuidVenda], [ValorPIS], [ValorCOFINS], [BaseCalculoPIS], [BaseCalculoCOFINS], [ValorICMS], [BaseCalculoICMS], [ValorUnitario], [ValorLiquido], [CSOSN], [CST], [CFOP], [Acrescimo], [DESCONTO], [OfertaFidelidadeWeb], [CodigoAgenteTuristico], [SAT])
+VALUES (@Código_Produto, @Nome_Produto, @Operador, @Quantidade, @Unidade, @Grupo, @Subgrupo, @Preço, @Fornecedor, @Nº_Cupom, @Período, @Loja, @Composição, @Observação, @Não_Exibir_no_Cardápio, @Entrega, @Balcão, @Garçom, @Nº_Caixa, @Baixa_de_Estoque, @Contador_Inteiros, @Local_Impressão, @Cobrar_Serviço, @Hora, @Data_Caixa, @Nº_Terminal, @Tela_Venda, @Produto_Composto, @Código_Cliente, @Promotor, @Créditos, @Imposto, @Tributo, @COO, @Preço_Compra, @Pesável, @Dividido_por, @Pontos, @Vários_Cartões, @Cortesia, @Dinheiro, @Cheque, @Cartão, @Ticket, @Contra_Vale, @Pendura, @Data_Operação, @Data_Hora_Venda, @Loja_Cliente, @Operador_Venda, @CPF_CNPJ_Consumidor, @Serie_Fiscal, @Nº_do_ECF, @Data_Venda, @Nº_NFD, @Código_FLDE, @Cupom_Dividido, @Nº_Cupom_Anterior, @Nº_NF, @Serie_NF, @Subserie_NF, @Data_Movimento, @Um_Terço, @Exportado_Live, @Código_Adicional, @Impresso, @CST_PIS, @PIS_Tipo_Calculo, @PIS_valor, @PIS, @TIPO_ITEM, @CST_COFINS, @COFINS_Tipo_Calculo, @COFINS_valor, @COFINS, @PER_REDUCAO_BC_ICMS, @Setor, @GuidNfe, @Código_Fornecedor, @ProdutoHappyHour, @NFCe, @GuidVenda, @ValorPIS, @ValorCOFINS, @BaseCalculoPIS, @BaseCalculoCOFINS, @ValorICMS, @BaseCalculoICMS, @ValorUnitario, @ValorLiquido, @CSOSN, @CST, @CFOP, @Acrescimo, @Desconto, @OfertaFidelidadeWeb, @CodigoAgenteTuristico, @SAT)
 GO
 CREATE PROCEDURE [Recebimento_Limpeza]
-@NumeroMesa decimal(18,4) = NULL,
-@CartaoPortariaDelete bit = NULL
+@Mesa int = NULL,
+@CartaoPortariaDelete bit = NULL,
+@Nº_Cupom int = NULL
 AS
-SELECT * FROM [Recebimentos]
+-- once a table's bill (coupon @Nº_Cupom) is paid, its items, special sales and closed bill leave the table; a door card
+-- (@CartaoPortariaDelete) is also freed for the next customer
+DELETE FROM [Movimentação] WHERE [MESA] = @Mesa AND [Nº Cupom Entrega] IS NULL AND [Nº Cupom Balcão] IS NULL
+DELETE FROM [Vendas Especiais] WHERE [Mesa] = @Mesa
+DELETE FROM [Mesas Agrupadas] WHERE [Mesa Agrupada] = CONVERT(varchar(100), @Mesa)
+DELETE FROM [Contas Fechadas] WHERE [Mesa] = @Mesa AND (@Nº_Cupom IS NULL OR [Nº Cupom] = @Nº_Cupom)
+IF @CartaoPortariaDelete = 1
+    DELETE FROM [Cartoes Gerados] WHERE [Cartão] = @Mesa
 GO
 CREATE PROCEDURE [Recebimento_Procura_Controle]
 @Loja int = NULL,
-@Caixa int = NULL,
-@Caixa2 decimal(18,4) = NULL,
-@Fechamento varchar(255) = NULL,
-@Tipo_Pagamento varchar(255) = NULL,
-@p6 bit = NULL
+@Data_Caixa datetime = NULL,
+@Nº_Caixa int = NULL,
+@Nº_Fechamento int = NULL,
+@Tipo_Pagamento varchar(100) = NULL,
+@Ultimo bit = NULL
 AS
-SELECT * FROM [Recebimentos] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the control number of a till closing's receipt of one payment form: the latest one (@Ultimo) or the first
+SELECT TOP 1 [N Controle] FROM [Recebimentos]
+WHERE [Loja] = @Loja AND CONVERT(date, [Data Caixa]) = CONVERT(date, @Data_Caixa) AND [Nº Caixa] = @Nº_Caixa
+  AND [Nº Fechamento] = @Nº_Fechamento AND [Tipo Pagamento] = @Tipo_Pagamento
+ORDER BY CASE WHEN @Ultimo = 1 THEN -[N Controle] ELSE [N Controle] END
 GO
 CREATE PROCEDURE [Recebimento_Verifica_Conta_Fechada]
-@mEsa decimal(18,4) = NULL
+@Mesa int = NULL
 AS
-SELECT * FROM [Recebimentos]
+-- the closed bill of a table, if it has one (its coupon and the people it was split for), with the
+-- ECF, CER and COO of the table's bill conference (Conta_Update_COO_CER's ECF_CER_COO key on its items)
+SELECT C.[Mesa], C.[Nº Cupom], C.[Nº Pessoas], C.[Data/Hora Fechamento], C.[Operador],
+       SUBSTRING(K.[Chave], 10, 6) AS [COO], SUBSTRING(K.[Chave], 5, 4) AS [CER], SUBSTRING(K.[Chave], 1, 3) AS [Nº ECF]
+FROM [Contas Fechadas] C
+LEFT JOIN (SELECT MAX([Conferencia_Conta_ECF_CER_COO]) AS [Chave] FROM [Movimentação] WHERE [Mesa] = @Mesa) K ON 1 = 1
+WHERE C.[Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Regiao_Cadastro_Inserir]
 @NomeRegiao varchar(100) = NULL,
@@ -13813,19 +15259,35 @@ CREATE PROCEDURE [Relacionamento_Financeiro_Insert]
 @Controle_Conta_Financeira int = NULL,
 @Controle_Conta_a_Pagar int = NULL,
 @Loja int = NULL,
-@GUID varchar(255) = NULL
+@GUID varchar(50) = NULL
 AS
-INSERT INTO [Relacionamento Financeiro] ([Codigo Conta Financeira], [Controle Conta Financeira], [Controle Conta a Pagar], [Loja]) VALUES (@Codigo_Conta_Financeira, @Controle_Conta_Financeira, @Controle_Conta_a_Pagar, @Loja)
+INSERT INTO [Relacionamento Financeiro] ([Codigo Conta Financeira], [Controle Conta Financeira], [Controle Conta a Pagar], [Loja], [GUID])
+VALUES (@Codigo_Conta_Financeira, @Controle_Conta_Financeira, @Controle_Conta_a_Pagar, @Loja, @GUID)
 GO
 CREATE PROCEDURE [Restaura_Cupom_Seleciona_Produto]
 AS
 SELECT * FROM [Produto]
 GO
 CREATE PROCEDURE [RetornaTextoDeOlhoNoImposto]
-@coo varchar(255) = NULL,
-@serieEcf varchar(255) = NULL
+@coo int = NULL,
+@serieEcf varchar(100) = NULL,
+@TextoCompleto bit = 1,
+@UF varchar(2) = NULL
 AS
-SELECT * FROM [OlhoNoImposto]
+-- the approximate taxes of a receipt's items (their products' NCM rates of the IBPT table), as the text the receipt's
+-- footer prints (@TextoCompleto) or only the value, and the total
+-- unused: @UF (the IBPT table kept here has the national and imported rates only, none per state)
+DECLARE @Total decimal(18,4), @Vendido decimal(18,4)
+SELECT @Total = ISNULL(SUM(M.[Quantidade] * M.[Preço] * CONVERT(decimal(18,4), ISNULL(NULLIF(I.[AliqNac], ''), '0')) / 100), 0),
+       @Vendido = ISNULL(SUM(M.[Quantidade] * M.[Preço]), 0)
+FROM [Movimentação] M
+LEFT JOIN [Estoque] E ON E.[Código Produto] = M.[Código Produto] AND E.[Loja] = M.[loja]
+LEFT JOIN [OlhoNoImposto] I ON I.[Codigo] = E.[COD_NCM]
+WHERE M.[COO] = @coo AND (ISNULL(@serieEcf, '') = '' OR M.[Serie Fiscal] = @serieEcf) AND ISNULL(M.[ItemCancelado], 0) = 0
+SELECT CASE WHEN @TextoCompleto = 1
+            THEN 'Val Aprox Tributos R$ ' + CONVERT(varchar(20), CONVERT(decimal(18,2), @Total)) + ' (' + CONVERT(varchar(20), CONVERT(decimal(18,2), CASE WHEN @Vendido > 0 THEN 100 * @Total / @Vendido ELSE 0 END)) + '%) Fonte: IBPT'
+            ELSE CONVERT(varchar(20), CONVERT(decimal(18,2), @Total)) END AS [Texto],
+       CONVERT(decimal(18,2), @Total) AS [TotalTributos]
 GO
 CREATE PROCEDURE [RetornoTEF_Delete]
 AS
@@ -13868,27 +15330,40 @@ AS
 SELECT * FROM [pedido]
 GO
 CREATE PROCEDURE [Seleciona_Infos_Produto_Vendido]
-@Mesa decimal(18,4) = NULL,
-@Código int = NULL,
-@p3 decimal(18,4) = NULL
+@Mesa int = NULL,
+@Contador_Inteiros int = NULL,
+@Encerrado int = NULL
 AS
-SELECT * FROM [Produto] WHERE (@Código IS NULL OR [Código] = @Código)
+-- an item of a table by its counter; @Encerrado: 1 the closed items, 0 the open ones, any other value both
+SELECT * FROM [Movimentação]
+WHERE [MESA] = @Mesa AND [Contador Inteiros] = @Contador_Inteiros
+  AND (@Encerrado NOT IN (0, 1) OR ISNULL([Encerrado], 0) = @Encerrado)
+ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [Seleciona_Pedido_Entrega]
-@p1 decimal(18,4) = NULL,
-@p2 decimal(18,4) = NULL,
+@Mesa int = NULL,
+@Código_Cliente int = NULL,
 @Loja int = NULL,
-@TextoDigitado decimal(18,4) = NULL
+@Nº_Cupom_Entrega int = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- a customer's delivery order (its coupon) on the delivery table, with when it left and its receipt
+SELECT TOP 1 [Horário Saída], [COO], [CodigoExterno], [Retirada Balcão], [Loja Destino Pedido], [Nº Cupom Entrega], [Código Cliente], [MESA]
+FROM [Movimentação]
+WHERE (@Mesa IS NULL OR [MESA] = @Mesa) AND [Código Cliente] = @Código_Cliente AND [loja] = @Loja AND [Nº Cupom Entrega] = @Nº_Cupom_Entrega
+ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [Select_Estoque_Cupom_Cancelado]
-@SerieEcf varchar(255) = NULL,
-@Coo decimal(18,4) = NULL,
+@SerieEcf varchar(100) = NULL,
+@Coo int = NULL,
 @Loja int = NULL,
 @cupomInteiro bit = NULL
 AS
-SELECT * FROM [Estoque] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the items of a cancelled receipt whose stock goes back: all of them when the whole receipt was cancelled
+-- (@cupomInteiro), else only those cancelled one by one
+SELECT M.[Código Produto] AS [CodigoProduto], M.[Quantidade], M.[Nome Produto], M.[Contador Inteiros]
+FROM [Movimentação] M
+WHERE M.[COO] = @Coo AND M.[Serie Fiscal] = @SerieEcf AND M.[loja] = @Loja
+  AND (@cupomInteiro = 1 OR M.[ItemCancelado] = 1)
 GO
 CREATE PROCEDURE [Setores_Carrega_Grade]
 AS
@@ -13930,9 +15405,12 @@ AS
 UPDATE [Setores de Impressão RF] SET [Setor] = @Nome, [Data Atualização] = @Data_Atualização, [Operador] = @Operador WHERE [Código Setor] = @Codigo
 GO
 CREATE PROCEDURE [SetoresdeImpressaoRF_Seleciona]
-@valor varchar(255) = NULL
+@Setor varchar(100) = NULL
 AS
-SELECT * FROM [Setores de Impressão RF]
+-- the print sectors of the handheld terminals, all of them or the one named
+SELECT [Código Setor], [Setor], [Cobrar Serviço], [Operador], [Data Atualização] FROM [Setores de Impressão RF]
+WHERE ISNULL(@Setor, '') = '' OR [Setor] = @Setor OR CONVERT(varchar(20), [Código Setor]) = @Setor
+ORDER BY [Setor]
 GO
 CREATE PROCEDURE [Status_Balcao_Delete]
 @arz_Numero int = NULL,
@@ -13952,9 +15430,19 @@ AS
 INSERT INTO [Status CE] ([Config Loja]) VALUES (@Config_Loja)
 GO
 CREATE PROCEDURE [Status_CE_Select]
-@Config_Loja int = NULL
+@Config_Loja int = NULL,
+@TodasLojas bit = 0
 AS
-SELECT * FROM [Status CE]
+-- the last contact of the delivery central's capture with the store (@Config_Loja), or with every store (@TodasLojas),
+-- and the minutes since
+IF @TodasLojas = 1
+    SELECT L.[Código Loja] AS [Nº Loja], L.[Nome Loja], S.[Ultimo Contato], DATEDIFF(minute, S.[Ultimo Contato], GETDATE()) AS [Tempo]
+    FROM [Lojas] L
+    LEFT JOIN (SELECT [Config Loja], MAX([Data/Hora]) AS [Ultimo Contato] FROM [Status CE] GROUP BY [Config Loja]) S ON S.[Config Loja] = L.[Código Loja]
+    ORDER BY L.[Código Loja]
+ELSE
+    SELECT MAX([Data/Hora]) AS [Ultimo Contato], DATEDIFF(minute, MAX([Data/Hora]), GETDATE()) AS [Tempo]
+    FROM [Status CE] WHERE [Config Loja] = @Config_Loja
 GO
 CREATE PROCEDURE [Subgrupos_Desconto_Carrega_Grade]
 @CodigoDesconto decimal(18,4) = NULL
@@ -14003,7 +15491,6 @@ AS
 INSERT INTO [Table Live] ([Numero Cupom], [Nome Computador], [Cancelado], [Day Caixa], [Numero Caixa], [Numero Loja], [Cupom Reenvio], [Cx Unifixado], [guid Venda Gravar]) VALUES (@Numero_Cupom, @Nome_Computador, @Cancelado, @Day_Caixa, @Numero_Caixa, @Numero_Loja, @Cupom_Reenvio, @Cx_Unifixado, @guid_Venda_Gravar)
 GO
 CREATE PROCEDURE [Table_Live_Select]
-@Function varchar(255) = NULL
 AS
 SELECT [Numero Cupom] AS [Nº Cupom], [Nome Computador], [Cancelado], [Day Caixa] AS [Data Caixa], [Numero Caixa] AS [Nº Caixa], [Numero Loja] AS [Nº Loja], [Cupom Reenvio] AS [Reenvio] FROM [Table Live]
 GO
@@ -14053,12 +15540,12 @@ UPDATE [Terminal IP] SET [IP] = @Nome, [Data Atualização] = @Data_Atualizaçã
 GO
 CREATE PROCEDURE [Ticket_1a1_ECF_Insert]
 @Nº_Ticket decimal(18,4) = NULL,
-@NomeProduto varchar(255) = NULL,
-@Query varchar(255) = NULL,
-@booleano bit = NULL,
+@Nome_Produto varchar(100) = NULL,
+@Observação varchar(255) = NULL,
+@Impresso bit = NULL,
 @Nº_Terminal int = NULL
 AS
-INSERT INTO [Ticket 1a1 ECF] ([Nº Ticket], [Nº Terminal]) VALUES (@Nº_Ticket, @Nº_Terminal)
+INSERT INTO [Ticket 1a1 ECF] ([Nº Ticket], [Nome Produto], [Observação], [Impresso], [Nº Terminal]) VALUES (@Nº_Ticket, @Nome_Produto, @Observação, @Impresso, @Nº_Terminal)
 GO
 CREATE PROCEDURE [Ticket_1a1_ECF_Limpa]
 @Nº_Terminal int = NULL
@@ -14066,9 +15553,11 @@ AS
 DELETE FROM [Ticket 1a1 ECF] WHERE [Nº Terminal] = @Nº_Terminal
 GO
 CREATE PROCEDURE [Ticket_1a1_ECF_Select_Ticket_Terminal]
-@Nº_Ticket decimal(18,4) = NULL
+@Nº_Ticket decimal(18,4) = NULL,
+@Nº_Terminal int = NULL
 AS
-SELECT * FROM [Ticket 1a1 ECF] WHERE (@Nº_Ticket IS NULL OR [Nº Ticket] = @Nº_Ticket)
+-- the terminal's one-by-one ticket still to be printed (none once it is printed)
+SELECT * FROM [Ticket 1a1 ECF] WHERE [Nº Ticket] = @Nº_Ticket AND [Nº Terminal] = @Nº_Terminal AND ISNULL([Impresso], 0) = 0
 GO
 CREATE PROCEDURE [Tickets_Carrega_Grade]
 @Loja int = NULL
@@ -14156,22 +15645,34 @@ AS
 SELECT [NomeTime], [Operador], [DataAtualizacao] FROM [TimesFutebol] WHERE [Código Loja] = @Loja AND (ISNULL(@Filtro, '') = '' OR [NomeTime] LIKE '%' + @Filtro + '%') ORDER BY [NomeTime]
 GO
 CREATE PROCEDURE [TimesFutebol_FiltraGrade]
-@p1 varchar(255) = NULL,
-@p2 varchar(255) = NULL,
-@p3 varchar(255) = NULL
+@TipoPesquisa int = NULL,
+@Texto varchar(100) = NULL,
+@Loja int = NULL
 AS
+-- the store's football teams: by part of the name (0, the screen's "Nome Time") or by the exact name (1, the duplicate check)
 SELECT * FROM [TimesFutebol]
+WHERE [CodigoLoja] = @Loja
+  AND ((@TipoPesquisa = 1 AND [NomeTime] = @Texto) OR (ISNULL(@TipoPesquisa, 0) <> 1 AND [NomeTime] LIKE '%' + ISNULL(@Texto, '') + '%'))
+ORDER BY [NomeTime]
 GO
 CREATE PROCEDURE [TimesFutebol_InsertInicial]
-@p1 varchar(255) = NULL
+@Loja int = NULL
 AS
-SELECT * FROM [TimesFutebol]
+-- the store's first list of teams, when it has none yet
+IF NOT EXISTS (SELECT 1 FROM [TimesFutebol] WHERE [CodigoLoja] = @Loja)
+    INSERT INTO [TimesFutebol] ([NomeTime], [CodigoLoja], [Código Loja], [DataAtualizacao], [Operador], [Versao])
+    SELECT T.[NomeTime], @Loja, @Loja, GETDATE(), 'USUARIO MASTER', 1
+    FROM (SELECT 'ATLETICO MINEIRO' AS [NomeTime] UNION ALL SELECT 'ATHLETICO PARANAENSE' UNION ALL SELECT 'BAHIA' UNION ALL SELECT 'BOTAFOGO'
+          UNION ALL SELECT 'CORINTHIANS' UNION ALL SELECT 'CORITIBA' UNION ALL SELECT 'CRUZEIRO' UNION ALL SELECT 'FLAMENGO'
+          UNION ALL SELECT 'FLUMINENSE' UNION ALL SELECT 'GOIAS' UNION ALL SELECT 'GREMIO' UNION ALL SELECT 'INTERNACIONAL'
+          UNION ALL SELECT 'PALMEIRAS' UNION ALL SELECT 'SANTOS' UNION ALL SELECT 'SAO PAULO' UNION ALL SELECT 'SPORT'
+          UNION ALL SELECT 'VASCO DA GAMA' UNION ALL SELECT 'VITORIA') T
 GO
 CREATE PROCEDURE [TimesFutebol_Selecionar]
-@p1 varchar(255) = NULL,
-@p2 varchar(255) = NULL
+@NomeTime varchar(100) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [TimesFutebol]
+SELECT * FROM [TimesFutebol] WHERE [NomeTime] = @NomeTime AND [CodigoLoja] = @Loja
 GO
 CREATE PROCEDURE [TipoMidia_Insert_Registro_PedidoOnline]
 @TipoMidia int = NULL
@@ -14185,58 +15686,73 @@ SELECT * FROM [TIPONF_CFOP] WHERE (@ID_TIPO_NOTA IS NULL OR [ID_TIPO_NOTA] = @ID
 GO
 CREATE PROCEDURE [TIPONF_CFOP_Update]
 @ID_TIPO_NOTA int = NULL,
-@p2 varchar(255) = NULL,
-@OPERADOR varchar(255) = NULL,
-@GetSelectedValue varchar(255) = NULL,
-@GetSelectedValue2 varchar(255) = NULL,
-@GetSelectedValue3 varchar(255) = NULL,
-@NaturezaOp varchar(255) = NULL,
-@COD_CST int = NULL,
-@TipoCSOSN bit = NULL,
+@DT_ATUALIZACAO datetime = NULL,
+@OPERADOR varchar(100) = NULL,
+@COD_CFOP_SERV varchar(100) = NULL,
+@COD_CFOP_TRIB varchar(100) = NULL,
+@COD_CFOP_SUBS varchar(100) = NULL,
+@NATUREZA_OPERACAO varchar(100) = NULL,
+@COD_CST varchar(10) = NULL,
+@CSOSN bit = NULL,
 @Tributado bit = NULL,
-@InfAdic varchar(255) = NULL,
-@Obj_MovimentarEstoqueChk bit = NULL,
-@Obj_RealizarRecebimentoChk bit = NULL,
-@Obj_CancelarContasAPagarChk bit = NULL,
-@Obj_EfetuarCreditoContaClienteChk bit = NULL,
-@TipoDocumento varchar(255) = NULL,
-@rBtnPrecoCusto varchar(255) = NULL,
-@InfAdicFisco varchar(255) = NULL,
-@GetSelectedValue4 varchar(255) = NULL,
+@infCpl varchar(100) = NULL,
+@MovimentaEstoque bit = NULL,
+@RealizaRecebimento bit = NULL,
+@CancelaContasAPagar bit = NULL,
+@EfetuaCreditoCliente bit = NULL,
+@TipoDoc int = NULL,
+@PrecoAUsar decimal(18,4) = NULL,
+@InfoAddFisco varchar(100) = NULL,
+@CodigoTipoNota int = NULL,
 @FinalidadeNFe decimal(18,4) = NULL,
 @TributadoPISCOFINS bit = NULL,
-@CST_PIS varchar(255) = NULL,
-@TipoCalculoPIS int = NULL,
+@CST_PIS varchar(100) = NULL,
+@TipoCalculoPIS varchar(20) = NULL,
 @AliquotaPISPer decimal(18,4) = NULL,
 @AliquotaPISValor decimal(18,4) = NULL,
-@CST_COFINS varchar(255) = NULL,
-@TipoCalculoCOFINS int = NULL,
+@CST_COFINS varchar(100) = NULL,
+@TipoCalculoCOFINS varchar(20) = NULL,
 @AliquotaCOFINSPer decimal(18,4) = NULL,
 @AliquotaCOFINSValor decimal(18,4) = NULL
 AS
-UPDATE [TIPONF_CFOP] SET [OPERADOR] = @OPERADOR, [Tributado] = @Tributado, [FinalidadeNFe] = @FinalidadeNFe, [TributadoPISCOFINS] = @TributadoPISCOFINS, [CST_PIS] = @CST_PIS, [TipoCalculoPIS] = @TipoCalculoPIS, [AliquotaPISPer] = @AliquotaPISPer, [AliquotaPISValor] = @AliquotaPISValor, [CST_COFINS] = @CST_COFINS, [TipoCalculoCOFINS] = @TipoCalculoCOFINS, [AliquotaCOFINSPer] = @AliquotaCOFINSPer, [AliquotaCOFINSValor] = @AliquotaCOFINSValor WHERE [ID_TIPO_NOTA] = @ID_TIPO_NOTA AND [COD_CST] = @COD_CST
+-- the note type's CFOP and tax settings; the screen saves a new note type under the next number, so it is inserted when missing
+IF EXISTS (SELECT 1 FROM [TIPONF_CFOP] WHERE [ID_TIPO_NOTA] = @ID_TIPO_NOTA)
+    UPDATE [TIPONF_CFOP] SET [DT_ATUALIZACAO] = @DT_ATUALIZACAO, [OPERADOR] = @OPERADOR, [COD_CFOP_SERV] = @COD_CFOP_SERV, [COD_CFOP_TRIB] = @COD_CFOP_TRIB, [COD_CFOP_SUBS] = @COD_CFOP_SUBS, [NATUREZA_OPERACAO] = @NATUREZA_OPERACAO, [COD_CST] = @COD_CST, [CSOSN] = @CSOSN, [Tributado] = @Tributado, [infCpl] = @infCpl, [MovimentaEstoque] = @MovimentaEstoque, [RealizaRecebimento] = @RealizaRecebimento, [CancelaContasAPagar] = @CancelaContasAPagar, [EfetuaCreditoCliente] = @EfetuaCreditoCliente, [TipoDoc] = @TipoDoc, [PrecoAUsar] = @PrecoAUsar, [InfoAddFisco] = @InfoAddFisco, [CodigoTipoNota] = @CodigoTipoNota, [FinalidadeNFe] = @FinalidadeNFe, [TributadoPISCOFINS] = @TributadoPISCOFINS, [CST_PIS] = @CST_PIS, [TipoCalculoPIS] = @TipoCalculoPIS, [AliquotaPISPer] = @AliquotaPISPer, [AliquotaPISValor] = @AliquotaPISValor, [CST_COFINS] = @CST_COFINS, [TipoCalculoCOFINS] = @TipoCalculoCOFINS, [AliquotaCOFINSPer] = @AliquotaCOFINSPer, [AliquotaCOFINSValor] = @AliquotaCOFINSValor
+    WHERE [ID_TIPO_NOTA] = @ID_TIPO_NOTA
+ELSE
+    INSERT INTO [TIPONF_CFOP] ([ID_TIPO_NOTA], [DT_ATUALIZACAO], [OPERADOR], [COD_CFOP_SERV], [COD_CFOP_TRIB], [COD_CFOP_SUBS], [NATUREZA_OPERACAO], [COD_CST], [CSOSN], [Tributado], [infCpl], [MovimentaEstoque], [RealizaRecebimento], [CancelaContasAPagar], [EfetuaCreditoCliente], [TipoDoc], [PrecoAUsar], [InfoAddFisco], [CodigoTipoNota], [FinalidadeNFe], [TributadoPISCOFINS], [CST_PIS], [TipoCalculoPIS], [AliquotaPISPer], [AliquotaPISValor], [CST_COFINS], [TipoCalculoCOFINS], [AliquotaCOFINSPer], [AliquotaCOFINSValor])
+    VALUES (@ID_TIPO_NOTA, @DT_ATUALIZACAO, @OPERADOR, @COD_CFOP_SERV, @COD_CFOP_TRIB, @COD_CFOP_SUBS, @NATUREZA_OPERACAO, @COD_CST, @CSOSN, @Tributado, @infCpl, @MovimentaEstoque, @RealizaRecebimento, @CancelaContasAPagar, @EfetuaCreditoCliente, @TipoDoc, @PrecoAUsar, @InfoAddFisco, @CodigoTipoNota, @FinalidadeNFe, @TributadoPISCOFINS, @CST_PIS, @TipoCalculoPIS, @AliquotaPISPer, @AliquotaPISValor, @CST_COFINS, @TipoCalculoCOFINS, @AliquotaCOFINSPer, @AliquotaCOFINSValor)
 GO
 CREATE PROCEDURE [TOTALIZADOR_ICMS_Verificar]
-@CodigoProduto decimal(18,4) = NULL,
+@CodigoProduto float = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Totalizador Local] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the fiscal printer's totalizer for the product's tax: the rate loaded in the printer ([ECF Aliquotas]) equal to the
+-- product's own (ICMS, or ISS for services); products under substitution, exempt or not taxed need none (0);
+-- NULL when the printer lacks the rate or the product is unknown
+SELECT CASE WHEN E.[Tributo] IN ('F', 'I', 'N') THEN 0
+            ELSE (SELECT TOP 1 A.[VALOR] FROM [ECF Aliquotas] A
+                  WHERE A.[VALOR] = E.[Imposto] AND ((E.[Tributo] = 'S' AND A.[TIPO] = 'S') OR (ISNULL(E.[Tributo], 'T') <> 'S' AND ISNULL(A.[TIPO], 'T') <> 'S'))) END AS [totalizador],
+       E.[Tributo], E.[Imposto]
+FROM (SELECT 1 AS [um]) U
+LEFT JOIN [Estoque] E ON E.[Código Produto] = @CodigoProduto AND E.[Loja] = @Loja
 GO
 CREATE PROCEDURE [Transferencia_Mesa_ECF_Insert]
-@Origem decimal(18,4) = NULL,
-@Destino decimal(18,4) = NULL,
-@Codigo decimal(18,4) = NULL,
+@Origem int = NULL,
+@Destino int = NULL,
+@Codigo float = NULL,
 @Quantidade decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @Hora datetime = NULL,
-@Periodo decimal(18,4) = NULL,
-@Operador varchar(255) = NULL,
+@Periodo varchar(100) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL,
+@Data_Caixa datetime = NULL,
 @Nº_Caixa int = NULL,
-@Caixa decimal(18,4) = NULL,
-@Sequencia decimal(18,4) = NULL
+@Sequencia int = NULL
 AS
-INSERT INTO [Transferencia Mesa ECF] ([Quantidade], [Preço], [Loja], [Nº Caixa]) VALUES (@Quantidade, @Preço, @Loja, @Nº_Caixa)
+INSERT INTO [Transferencia Mesa ECF] ([Mesa Origem], [Mesa Destino], [Código Produto], [Quantidade], [Preço], [Data/Hora], [Período], [Operador], [Loja], [Data Caixa], [Nº Caixa], [Numero Sequencia])
+VALUES (@Origem, @Destino, @Codigo, @Quantidade, @Preço, @Hora, @Periodo, @Operador, @Loja, @Data_Caixa, @Nº_Caixa, @Sequencia)
 GO
 CREATE PROCEDURE [Muda_Situacao_Mesa]
 @Situacao_1 varchar(50) = NULL,
@@ -14244,7 +15760,10 @@ CREATE PROCEDURE [Muda_Situacao_Mesa]
 @CooConferenciaConta_3 varchar(50) = NULL,
 @NumeroSerieECFConferenciaConta_4 varchar(100) = NULL
 AS
-UPDATE [Movimentação] SET [Situação] = @Situacao_1 WHERE [Mesa] = @Mesa_2
+UPDATE [Movimentação] SET [Situação] = @Situacao_1,
+  [CooConferenciaConta] = CASE WHEN ISNULL(@CooConferenciaConta_3, '') = '' THEN NULL ELSE @CooConferenciaConta_3 END,
+  [NumeroSerieECFConferenciaConta] = @NumeroSerieECFConferenciaConta_4
+WHERE [Mesa] = @Mesa_2
 GO
 CREATE PROCEDURE [Seleciona_Sequencia_Mesa]
 @Mesa int = NULL
@@ -14257,53 +15776,59 @@ CREATE PROCEDURE [Transfere_Mesa]
 @UF varchar(2) = NULL,
 @ComTempECF bit = NULL
 AS
-UPDATE [Movimentação] SET [Mesa] = @Destino, [Mesa Original] = @Destino WHERE [Mesa] = @Origem
+-- the table's items move to the destination table; where the fiscal printer's receipt follows the items (states SC and AL,
+-- or an open receipt, @ComTempECF) each item keeps the table its receipt was opened on
+UPDATE [Movimentação] SET [Mesa Antes Tranferencia] = [MESA], [MESA] = @Destino,
+  [Mesa Original] = CASE WHEN @UF IN ('SC', 'AL') OR @ComTempECF = 1 THEN ISNULL([Mesa Original], CONVERT(varchar(100), @Origem)) ELSE CONVERT(varchar(100), @Destino) END
+WHERE [MESA] = @Origem
 GO
 CREATE PROCEDURE [Transferencia_Mesa_Local_Insert]
-@Origem decimal(18,4) = NULL,
-@Destino decimal(18,4) = NULL,
-@Codigo decimal(18,4) = NULL,
+@Origem int = NULL,
+@Destino int = NULL,
+@Codigo float = NULL,
 @Quantidade decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @Hora datetime = NULL,
-@Periodo decimal(18,4) = NULL,
-@Operador varchar(255) = NULL,
+@Periodo varchar(100) = NULL,
+@Operador varchar(100) = NULL,
 @Loja int = NULL,
 @Gravar_em_Moviment bit = NULL,
-@Caixa datetime = NULL,
-@Caixa2 decimal(18,4) = NULL,
-@Sequencia decimal(18,4) = NULL,
-@Nome_Produto varchar(255) = NULL,
-@arzImpresso bit = NULL,
-@guidVendaGravar varchar(255) = NULL
+@Data_Caixa datetime = NULL,
+@Nº_Caixa int = NULL,
+@Sequencia int = NULL,
+@Nome_Produto varchar(100) = NULL,
+@Impresso bit = NULL,
+@GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [Transferencia Mesa] ([Quantidade], [Preço], [Nome Produto], [Código Produto], [Loja], [Data Caixa]) VALUES (@Quantidade, @Preço, @Nome_Produto, @Codigo, @Loja, @Caixa)
+INSERT INTO [Transferencia Mesa] ([Mesa Origem], [Mesa Destino], [Código Produto], [Quantidade], [Preço], [Data/Hora], [Período], [Operador], [Loja], [Gravar em Moviment], [Data Caixa], [Nº Caixa], [Numero Sequencia], [Nome Produto], [Impresso], [GuidVenda])
+VALUES (@Origem, @Destino, @Codigo, @Quantidade, @Preço, @Hora, @Periodo, @Operador, @Loja, @Gravar_em_Moviment, @Data_Caixa, @Nº_Caixa, @Sequencia, @Nome_Produto, @Impresso, @GuidVenda)
 GO
 CREATE PROCEDURE [TransferenciaEstoques_Insert]
 @Código_Produto float = NULL,
 @Quantidade decimal(18,4) = NULL,
 @Preço decimal(18,4) = NULL,
 @Valor decimal(18,4) = NULL,
-@Operador varchar(255) = NULL,
-@arzData datetime = NULL,
+@Operador varchar(100) = NULL,
+@Data datetime = NULL,
 @Loja int = NULL,
 @Código_Transferencia int = NULL,
 @Código_Estoque_Origem decimal(18,4) = NULL,
 @Código_Estoque_Destino decimal(18,4) = NULL,
-@Perdas varchar(255) = NULL,
+@Perdas varchar(100) = NULL,
 @Transferência bit = NULL,
 @Composto bit = NULL,
 @Almoxarifado bit = NULL,
 @Processamento bit = NULL,
-@Loja_Destino varchar(255) = NULL,
+@Loja_Destino varchar(100) = NULL,
 @Transferência_Loja int = NULL,
-@arzMotivo varchar(255) = NULL,
+@Motivo varchar(255) = NULL,
 @Almoxarifado_Composto bit = NULL,
 @Parte_Composto bit = NULL,
-@MotivoDesperdicio varchar(255) = NULL,
-@OperadorDesperdicio varchar(255) = NULL
+@Motivo_Desperdicio varchar(255) = NULL,
+@Operador_Desperdicio varchar(100) = NULL
 AS
-INSERT INTO [Transferencia Estoques] ([Código Produto], [Quantidade], [Preço], [Valor], [Operador], [Loja], [Código Transferencia], [Código Estoque Origem], [Código Estoque Destino], [Perdas], [Transferência], [Almoxarifado], [Processamento], [Loja Destino], [Transferência Loja], [Almoxarifado Composto], [Parte Composto]) VALUES (@Código_Produto, @Quantidade, @Preço, @Valor, @Operador, @Loja, @Código_Transferencia, @Código_Estoque_Origem, @Código_Estoque_Destino, @Perdas, @Transferência, @Almoxarifado, @Processamento, @Loja_Destino, @Transferência_Loja, @Almoxarifado_Composto, @Parte_Composto)
+INSERT INTO [Transferencia Estoques] ([Código Produto], [Quantidade], [Preço], [Valor], [Operador], [Data], [Loja], [Código Transferencia], [Código Estoque Origem], [Código Estoque Destino], [Perdas], [Transferência], [Composto], [Almoxarifado], [Processamento], [Loja Destino], [Transferência Loja], [Motivo], [Almoxarifado Composto], [Parte Composto], [Motivo Desperdicio], [Operador Desperdicio])
+VALUES (@Código_Produto, @Quantidade, @Preço, @Valor, @Operador, @Data, @Loja, @Código_Transferencia, @Código_Estoque_Origem, @Código_Estoque_Destino, @Perdas, @Transferência, @Composto, @Almoxarifado, @Processamento, @Loja_Destino, @Transferência_Loja, @Motivo, @Almoxarifado_Composto, @Parte_Composto, @Motivo_Desperdicio, @Operador_Desperdicio)
 GO
 CREATE PROCEDURE [Unidades_Carrega]
 @Codigo varchar(20) = '0',
@@ -14382,15 +15907,16 @@ AS
 DELETE FROM [Movimentação] WHERE [MESA] = @arzMesa AND [Contador Inteiros] = @Contador
 GO
 CREATE PROCEDURE [Vendas_Especiais_Insert]
-@arzMesa decimal(18,4) = NULL,
+@Mesa int = NULL,
 @Código_Produto float = NULL,
 @Quantidade decimal(18,4) = NULL,
-@arzCount decimal(18,4) = NULL,
-@Terminal decimal(18,4) = NULL,
+@Contador_Inteiros int = NULL,
+@Terminal int = NULL,
 @Encerrado bit = NULL,
-@CupomNumero decimal(18,4) = NULL
+@Cupom varchar(100) = NULL
 AS
-INSERT INTO [Vendas Especiais] ([Código Produto], [Encerrado]) VALUES (@Código_Produto, @Encerrado)
+INSERT INTO [Vendas Especiais] ([Mesa], [Código Produto], [Quantidade], [Contador Inteiros], [Terminal], [Encerrado], [Cupom Balcão])
+VALUES (@Mesa, @Código_Produto, @Quantidade, @Contador_Inteiros, @Terminal, @Encerrado, @Cupom)
 GO
 CREATE PROCEDURE [Vendas_Geral_Adiciona_Observacao]
 @MESA int = NULL,
@@ -14481,49 +16007,62 @@ CREATE PROCEDURE [Vendas_Geral_Inserir_Produto]
 @CodigoAgenteTuristico int = NULL,
 @ImprimirItem bit = NULL
 AS
-INSERT INTO [Movimentação] ([MESA], [Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Comanda], [Situação], [Local Impressão], [Observação], [Período], [Hora], [Observação Entrega], [telefone], [nomeCliente], [Forma Pagamento], [Operador], [Terminal], [1/3], [Composição], [Contador Inteiros], [Cobrar Serviço], [Cobrar Consumação], [Imposto], [Pontos], [Tributo], [Setor], [Promotor], [Créditos], [Taxa Entrega], [Impresso Fiscal], [Serie Fiscal], [Código Cliente], [Controle], [Troco], [Valor Desconto], [Retirada Balcão], [Horario Previsto], [Baixa de Estoque], [Tablita], [Mesa Original], [Numero Sequencia], [Gerado], [Loja Cliente], [ECF], [Impresso Pendente], [Data Movimento ECF], [Mesa Antes Tranferencia], [Capturado], [Preço Original], [Quantidade Original], [Adicional], [Código Adicional], [AdicionalMinimol], [cpfSocioTorcedor], [descontoSocioTorcedor], [eIngresso], [CPFCNPJ], [numPedido], [Encerrado], [Nome Balcão Pendente], [StatusPedido], [GuidNfe], [GuidAdicional], [Cod_ProdutoHappyHour], [Formulario], [guidVenda], [AcrescimoFracionado], [SubTotalItem], [TaxaServicoItem], [IdFracao], [PrecoPromocional], [CpfNoCupomFiscal], [CodigoIntegracao], [CodigoExterno], [PagoOnline], [ImprimirItem]) VALUES (@Mesa_1, @Garçom_2, @Código_Produto_3, @Nome_Produto_4, @Quantidade_5, @Preço_6, @Comanda_7, @Situação_8, @Local_Impressão_9, @Observação_10, @Período_11, @Hora_12, @Observação_Entrega_13, @Telefone_14, @Nome_Cliente_15, @Forma_Pagamento_16, @Operador_17, @Terminal_18, @1_3_19, @Composição_20, @Contador_Inteiros_21, @Cobrar_Serviço_22, @Cobrar_Consumação_23, @Imposto_24, @Pontos_25, @Tributo_26, @Setor_27, @Promotor_28, @Créditos_29, @Taxa_Entrega_30, @Impresso_Fiscal_31, @Serie_Fiscal_32, @Código_Cliente_33, @Controle_34, @Troco_35, @Valor_Desconto_36, @Retirada_Balcão_37, @Horario_Previsto_38, @Baixa_de_Estoque_39, @Tablita_40, @MesaOriginal_41, @Numero_Sequencia_42, @Gerado, @Loja_Cliente_44, @ECF_45, @Impresso_Pendente_46, @Data_Movimento_ECF_47, @Mesa_Antes_Tranferencia_48, @Capturado_49, @Preco_Original_50, @Quantidade_Original_51, @Adicional_52, @Código_Adicional_53, @AdicionalMinimol_54, @cpfSocioTorcedor_55, @descontoSocioTorcedor_56, @eIngresso_57, @cpfCnpj_58, @numPedido_62, @Encerrado_63, @nomeClientePendente_64, @StatusPedido_65, @GuidNfe_60, @GuidAdicional, @Cod_ProdutoHappyHour, @Formulario, @GuidVenda, @AcrescimoFracionado, @SubTotalItem, @TaxaServicoItem, @IdFracao, @PrecoPromocional, @CpfNoCupomFiscal, @CodigoIntegracao, @CodigoExterno, @PagoOnline, @ImprimirItem)
+INSERT INTO [Movimentação] ([MESA], [Garçom], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Comanda], [Situação], [Local Impressão], [Observação], [Período], [Hora], [Observação Entrega], [telefone], [nomeCliente], [Forma Pagamento], [Operador], [Terminal], [1/3], [Composição], [Contador Inteiros], [Cobrar Serviço], [Cobrar Consumação], [Imposto], [Pontos], [Tributo], [Setor], [Promotor], [Créditos], [Taxa Entrega], [Impresso Fiscal], [Serie Fiscal], [Código Cliente], [Controle], [Troco], [Valor Desconto], [Retirada Balcão], [Horario Previsto], [Baixa de Estoque], [Tablita], [Mesa Original], [Numero Sequencia], [Gerado], [Loja Cliente], [ECF], [Impresso Pendente], [Data Movimento ECF], [Mesa Antes Tranferencia], [Capturado], [Preço Original], [Quantidade Original], [Adicional], [Código Adicional], [AdicionalMinimol], [cpfSocioTorcedor], [descontoSocioTorcedor], [eIngresso], [CPFCNPJ], [numPedido], [Encerrado], [Nome Balcão Pendente], [StatusPedido], [GuidNfe], [GuidAdicional], [Cod_ProdutoHappyHour], [Formulario], [guidVenda], [AcrescimoFracionado], [SubTotalItem], [TaxaServicoItem], [IdFracao], [PrecoPromocional], [CpfNoCupomFiscal], [CodigoIntegracao], [CodigoExterno], [PagoOnline], [ImprimirItem], [Nome Cliente], [OfertaFidelidadeWeb], [Abateu Ponto], [CodigoAgenteTuristico]) VALUES (@Mesa_1, @Garçom_2, @Código_Produto_3, @Nome_Produto_4, @Quantidade_5, @Preço_6, @Comanda_7, @Situação_8, @Local_Impressão_9, @Observação_10, @Período_11, @Hora_12, @Observação_Entrega_13, @Telefone_14, @Nome_Cliente_15, @Forma_Pagamento_16, @Operador_17, @Terminal_18, @1_3_19, @Composição_20, @Contador_Inteiros_21, @Cobrar_Serviço_22, @Cobrar_Consumação_23, @Imposto_24, @Pontos_25, @Tributo_26, @Setor_27, @Promotor_28, @Créditos_29, @Taxa_Entrega_30, @Impresso_Fiscal_31, @Serie_Fiscal_32, @Código_Cliente_33, @Controle_34, @Troco_35, @Valor_Desconto_36, @Retirada_Balcão_37, @Horario_Previsto_38, @Baixa_de_Estoque_39, @Tablita_40, @MesaOriginal_41, @Numero_Sequencia_42, @Gerado, @Loja_Cliente_44, @ECF_45, @Impresso_Pendente_46, @Data_Movimento_ECF_47, @Mesa_Antes_Tranferencia_48, @Capturado_49, @Preco_Original_50, @Quantidade_Original_51, @Adicional_52, @Código_Adicional_53, @AdicionalMinimol_54, @cpfSocioTorcedor_55, @descontoSocioTorcedor_56, @eIngresso_57, @cpfCnpj_58, @numPedido_62, @Encerrado_63, @nomeClientePendente_64, @StatusPedido_65, @GuidNfe_60, @GuidAdicional, @Cod_ProdutoHappyHour, @Formulario, @GuidVenda, @AcrescimoFracionado, @SubTotalItem, @TaxaServicoItem, @IdFracao, @PrecoPromocional, @CpfNoCupomFiscal, @CodigoIntegracao, @CodigoExterno, @PagoOnline, @ImprimirItem, @nomeCliente_59, @OfertaFidelidadeWeb, @PontosFidelidade, @CodigoAgenteTuristico)
 SELECT SCOPE_IDENTITY() AS [ID]
 GO
 CREATE PROCEDURE [Vendas_Geral_Troca_Preco_Maior]
-@LeLista decimal(18,4) = NULL,
-@LeLista2 decimal(18,4) = NULL,
-@PrecoUnitario decimal(18,4) = NULL
+@Mesa int = NULL,
+@Contador_Inteiros int = NULL,
+@Preço decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+-- the pieces of a fractioned item (its counter) are charged at the highest of their prices
+UPDATE [Movimentação] SET [Preço Original] = ISNULL([Preço Original], [Preço]), [Preço] = @Preço
+WHERE [MESA] = @Mesa AND [Contador Inteiros] = @Contador_Inteiros
 GO
 CREATE PROCEDURE [Vendas_Geral_Troca_Qtde]
-@arzMesa decimal(18,4) = NULL,
-@arzCodigo decimal(18,4) = NULL,
-@arzCount decimal(18,4) = NULL,
-@arzQuantidade decimal(18,4) = NULL,
-@arzPonto decimal(18,4) = NULL,
-@arzCredito decimal(18,4) = NULL,
-@orgQuantidade decimal(18,4) = NULL
+@Mesa int = NULL,
+@Código_Produto float = NULL,
+@Contador_Inteiros int = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Pontos decimal(18,4) = NULL,
+@Créditos decimal(18,4) = NULL,
+@Quantidade_Original decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+UPDATE [Movimentação] SET [Quantidade] = @Quantidade, [Pontos] = @Pontos, [Créditos] = @Créditos, [Quantidade Original] = @Quantidade_Original
+WHERE [MESA] = @Mesa AND [Código Produto] = @Código_Produto AND [Contador Inteiros] = @Contador_Inteiros
 GO
 CREATE PROCEDURE [Vendas_Geral_Update_Produto]
 @MESA int = NULL,
-@CodigoAntigo decimal(18,4) = NULL,
+@CodigoAntigo float = NULL,
 @Terminal int = NULL,
-@Inteiro decimal(18,4) = NULL,
-@CodigoNovo decimal(18,4) = NULL,
-@Produto varchar(255) = NULL,
+@Contador_Inteiros int = NULL,
+@CodigoNovo float = NULL,
+@Produto varchar(100) = NULL,
 @Preço decimal(18,4) = NULL,
-@Impressora varchar(255) = NULL,
-@Servico bit = NULL,
-@Consumação varchar(255) = NULL,
+@Local_Impressão varchar(100) = NULL,
+@Cobrar_Serviço bit = NULL,
+@Cobrar_Consumação bit = NULL,
 @Imposto decimal(18,4) = NULL,
-@Ponto decimal(18,4) = NULL,
-@Tributo decimal(18,4) = NULL,
-@Credito decimal(18,4) = NULL
+@Pontos decimal(18,4) = NULL,
+@Tributo varchar(10) = NULL,
+@Créditos decimal(18,4) = NULL
 AS
-UPDATE [Movimentação] SET [Terminal] = @Terminal, [Produto] = @Produto, [Preço] = @Preço, [Consumação] = @Consumação, [Imposto] = @Imposto, [Tributo] = @Tributo WHERE [MESA] = @MESA
+-- an item of a table (its product and counter) becomes another product
+UPDATE [Movimentação] SET [Código Produto] = @CodigoNovo, [Nome Produto] = @Produto, [Produto] = @Produto, [Preço] = @Preço, [Terminal] = @Terminal,
+  [Local Impressão] = @Local_Impressão, [Cobrar Serviço] = @Cobrar_Serviço, [Cobrar Consumação] = @Cobrar_Consumação, [Imposto] = @Imposto,
+  [Pontos] = @Pontos, [Tributo] = @Tributo, [Créditos] = @Créditos
+WHERE [MESA] = @MESA AND [Código Produto] = @CodigoAntigo AND [Contador Inteiros] = @Contador_Inteiros
 GO
 CREATE PROCEDURE [Vendas_Seleciona_Infos_Cartao_Gerado]
-@ds_auxiliar_1 varchar(255) = NULL
+@Cartao decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+-- a door card's holder, consumption terms and what the card has consumed so far
+SELECT G.[Cartão], G.[Código Cliente], G.[Nome Cliente], G.[RG], G.[Telefone], G.[Homem], G.[consumação] AS [Consumação],
+  G.[Valor Consumação Homem], G.[Valor Consumação Mulher], G.[Limite], G.[Loja Cliente], G.[Pre Pago],
+  CASE WHEN ISNULL(G.[Maior18], 1) = 1 THEN 0 ELSE 1 END AS [Menor de Idade],
+  (SELECT ISNULL(SUM(M.[Quantidade] * M.[Preço]), 0) FROM [Movimentação] M WHERE M.[MESA] = G.[Cartão]) AS [Consumido]
+FROM [Cartoes Gerados] G
+WHERE G.[Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Vendas_Seleciona_Mesa_Agrupada]
 @Mesa int = NULL
@@ -14569,6 +16108,7 @@ CREATE PROCEDURE [PedidosOnline_Consulta_Item_Codigo_Externo]
 @CodigoIntegracao int = NULL,
 @CodigoExterno varchar(100) = NULL
 AS
+-- unused: @CodigoIntegracao (a product has one external code, [Estoque].[CodigoExterno], whichever integration sends it)
 SELECT TOP 1 [Código Produto] FROM [Estoque] WHERE [CodigoExterno] = @CodigoExterno
 GO
 CREATE PROCEDURE [PedidosOnline_Consulta_Movimentacao_Mesa]
@@ -14658,6 +16198,8 @@ CREATE PROCEDURE [FuncionariosAcessoSelect]
 @Loja int = NULL,
 @Modulo varchar(50) = NULL
 AS
+-- the operator's (or its profile's) rights on the screen in the store
+-- unused: @Modulo (the mode the program runs in, PDV, NFCe, SAT...; a screen's rights are the same in every mode)
 SELECT * FROM [Funcionários Acesso] WHERE [Código Funcionário] = @Codigo AND (@Tela IS NULL OR @Tela = '' OR [Tela] = @Tela) AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Numero_Cupom_Gera_Sequencial]

@@ -1,0 +1,134 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The fiscal jobs (J-054-96..107) on store 1's NFC-e settings and rows the tests seed, put back
+''' after each test.
+''' </summary>
+Public Class FiscalTests
+    Implements IDisposable
+
+    Private ReadOnly nfceAntes As DataRow
+
+    Public Sub New()
+        Tela.Retaguarda()
+        ' the licence's state, as a passed licence check leaves it
+        Config.ConfigEstado = "SP"
+        nfceAntes = Ambiente.Consulta("SELECT [NumeroSerie_NFCe], [NumeroNotaAtual_NFCe], [AssinarXML_NFCe], [Homologacao_NFCe] FROM [NFe]").Rows(0)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ambiente.Consulta("UPDATE [NFe] SET [NumeroSerie_NFCe] = " & Valor(nfceAntes(0)) & ", [NumeroNotaAtual_NFCe] = " & Valor(nfceAntes(1)) & ", [AssinarXML_NFCe] = " & Valor(nfceAntes(2)) & ", [Homologacao_NFCe] = " & Valor(nfceAntes(3)))
+        Tela.Fim()
+    End Sub
+
+    Private Shared Function Valor(ByVal v As Object) As String
+        If IsDBNull(v) Then Return "NULL"
+        If TypeOf v Is Boolean Then Return If(CBool(v), "1", "0")
+        Return "'" & CStr(v) & "'"
+    End Function
+
+    ' J-054-100: numbers 7 to 9 of NFC-e series 1 voided from the voiding screen (the touch
+    ' counter's Caixa menu opener): FiscalManager (the stand-in on its default address and
+    ' folder) answers SEFAZ's 102, the screen says so and the current number is moved past them
+    <Fact>
+    Public Sub InutilizacaoNFCeRespondida102()
+        Ambiente.Consulta("UPDATE [NFe] SET [NumeroSerie_NFCe] = '1', [NumeroNotaAtual_NFCe] = 5, [AssinarXML_NFCe] = 0, [Homologacao_NFCe] = 1")
+        Dim retornos = "C:/Ms/Sellerionet/NFCe/Backup/RET"
+        If Directory.Exists(retornos) Then Directory.Delete(retornos, True)
+        Dim mensagens As List(Of String)
+        Using New FiscalManager.FiscalManager("C:/NFCE/NEW", "http://localhost:9010/", New Sefaz.NotasSefaz("Sefaz"))
+            mensagens = Tela.Abre(Of FRM_Inutilizacao_Notas_NFCe)(Sub() FuncoesDados.TelaInutilizarNotasNFCe(),
+                Sub(t)
+                    CType(Membro(t, "txtNumeroInicial"), Control).Text = "7"
+                    CType(Membro(t, "txtNumeroFinal"), Control).Text = "9"
+                    CType(Membro(t, "txtMotivoInutilizacao"), Control).Text = "SALTO NA NUMERACAO"
+                    t.GetType().GetMethod("txtMotivoInutilizacao_KeyDown", Flags).Invoke(t, {Nothing, New KeyEventArgs(Keys.Enter)})
+                End Sub)
+        End Using
+        Assert.True(mensagens.Contains("Notas inutilizadas com sucesso."), String.Join(" / ", mensagens))
+        Dim ret = File.ReadAllText(Directory.GetFiles(retornos).Single())
+        Assert.Contains("102", ret)
+        Assert.Equal(9, CInt(Ambiente.Consulta("SELECT [NumeroNotaAtual_NFCe] FROM [NFe]").Rows(0)(0)))
+    End Sub
+
+    ' the range without its reason: the screen says so and sends nothing
+    <Fact>
+    Public Sub InutilizacaoSemMotivoRecusada()
+        Dim mensagens = Tela.Abre(Of FRM_Inutilizacao_Notas_NFCe)(Sub() FuncoesDados.TelaInutilizarNotasNFCe(),
+            Sub(t)
+                CType(Membro(t, "txtNumeroInicial"), Control).Text = "7"
+                CType(Membro(t, "txtNumeroFinal"), Control).Text = "9"
+                t.GetType().GetMethod("txtMotivoInutilizacao_KeyDown", Flags).Invoke(t, {Nothing, New KeyEventArgs(Keys.Enter)})
+            End Sub)
+        Assert.Equal({"Motivo da inutilização em branco !"}, mensagens)
+    End Sub
+
+    ' J-054-101: an NF-e the NF-e screen logged, found by its number on the query screen (as its
+    ' menu item opens it once the operator's password is taken) and cancelled from its row with
+    ' the operator's reason: the note is cancelled in the till's log and the list reloaded
+    <Fact>
+    Public Sub NFeConsultadaECancelada()
+        Const guid As String = "9a0c3e2a-0b6f-4f0e-9d6a-93043000a001"
+        Ambiente.Consulta("DELETE FROM [ECF Log Local] WHERE [nf-e] = 1 AND [coo] = 93043")
+        Ambiente.Consulta("INSERT INTO [ECF Log Local] ([Nº Loja], [DATA MOVIMENTO], [Data/Hora Emissao], [nf-e], [coo], [Num_Serie_NF], [chave_nfe], [Cancelado], [codigo_cliente], [CPF/CNPJ], [Total Documento], [GuidNFe], [TipoNota]) " &
+                          "VALUES (1, CONVERT(date, GETDATE()), GETDATE(), 1, 93043, 1, '35261211222333000181550010000930431000930439', 'N', 93001, '11444777000161', 25, '" & guid & "', 9301)")
+        Config.ConfigDataCaixa = Today.ToShortDateString()
+        Config.ConfigUsuarioNomeProvisorio = "ADMINISTRADOR"
+        Dim achadas As Integer = -1
+        Dim justificativa As New Timer With {.Interval = 200}
+        AddHandler justificativa.Tick, Sub()
+                                           For Each tela In Application.OpenForms.OfType(Of FRM_Cancelamento_NFe)().Where(Function(f) f.Visible).ToList()
+                                               CType(Membro(tela, "txtJustificativa"), TextBox).Text = "cliente desistiu da compra"
+                                               CType(Membro(tela, "btnMenuSeleciona"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                                           Next
+                                       End Sub
+        justificativa.Start()
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_Consulta_NFe)(Sub() Call New FRM_Consulta_NFe().ShowDialog(),
+                Sub(t)
+                    CType(Membro(t, "txtNumNFe"), Control).Text = "93043"
+                    CType(Membro(t, "btFiltrar"), Button).PerformClick()
+                    Dim grade = CType(Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                    achadas = grade.DataRowCount
+                    grade.FocusedRowHandle = 0
+                    t.GetType().GetMethod("GridView1_DoubleClick", Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                End Sub)
+            Assert.True(achadas = 1, String.Join(" / ", mensagens))
+            Dim nota = Ambiente.Consulta("SELECT [Cancelado], [Justificativa_Cancelamento] FROM [ECF Log Local] WHERE [nf-e] = 1 AND [coo] = 93043").Rows(0)
+            Assert.True(CStr(nota(0)) = "S", String.Join(" / ", mensagens))
+            Assert.Equal("CLIENTE DESISTIU DA COMPRA", CStr(nota(1)))
+            Assert.Contains("Nenhum registro encontrado !", mensagens)
+        Finally
+            justificativa.Dispose()
+            Ambiente.Consulta("DELETE FROM [ECF Log Local] WHERE [nf-e] = 1 AND [coo] = 93043")
+        End Try
+    End Sub
+
+    ' J-054-104: the SPED Fiscal file of February 2013 (report 85's screen, profile A as it
+    ' opens) holds the store's 0000 and the NF-e the screen issued that month as its C100
+    <Fact>
+    Public Sub SpedFiscalDoMesComC100()
+        Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [nf-e] = 1 AND [coo] = 93042")
+        Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [nf-e] = 1 AND [coo] = 93042")
+        Ambiente.Consulta("INSERT INTO [ECF Log] ([Nº Loja], [DATA MOVIMENTO], [Data/Hora Emissao], [nf-e], [coo], [Num_Serie_NF], [chave_nfe], [Cancelado], [codigo_cliente], [Total Documento], [Frete], [Seguro], [DESCONTO SUBTOTAL], [BCICMS], [ValorICMS], [ValorPIS], [ValorCOFINS]) " &
+                          "VALUES (1, '2013-02-14', '2013-02-14 10:30', 1, 93042, 1, '35130211222333000181550010000930421000930428', 'N', 93001, 25, 0, 0, 0, 25, 4.5, 0.41, 1.9)")
+        Dim texto As String = ""
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_SPED)(Sub() FuncoesDados.TelaGeradorSped(False, False),
+                Sub(t)
+                    CType(Membro(t, "txtDataInicio"), DevExpress.XtraEditors.DateEdit).EditValue = #2/1/2013#
+                    CType(Membro(t, "txtDataFim"), DevExpress.XtraEditors.DateEdit).EditValue = #2/28/2013#
+                    Clica(t, "btnMenuGeraTxtSped")
+                    texto = If(CType(Membro(t, "txtSped"), Control).Text, "")
+                End Sub)
+            Assert.True(texto.StartsWith("|0000|"), String.Join(" / ", mensagens))
+            Assert.Contains("|C100|1|0|93001|55|00|1|93042|35130211222333000181550010000930421000930428|14022013|14022013|25,00|", texto)
+            Assert.Contains("|9900|C100|1|", texto)
+        Finally
+            Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [nf-e] = 1 AND [coo] = 93042")
+        End Try
+    End Sub
+
+End Class
