@@ -28,7 +28,7 @@ Public Class CaixaTests
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Abertura Controle]; DELETE FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Nº Cupons Zerados] WHERE [Nº Caixa] = 9; DELETE FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA'")
+        Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Abertura Controle]; DELETE FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Nº Cupons Zerados] WHERE [Nº Caixa] = 9; DELETE FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA'; DELETE FROM [Caixas em Uso] WHERE [Numero Caixa] = 9")
     End Sub
 
     ' J-054-83: the register opens with the float typed on its screen
@@ -123,15 +123,110 @@ Public Class CaixaTests
         Assert.Equal(CInt(fechamento.Rows(0)("Nº Fechamento")), CInt(abertura.Rows(0)(0)))
     End Sub
 
-    ' runs acao, answering each message box with its default button (the screens stay open)
-    Private Shared Function Respondendo(ByVal acao As Action) As List(Of String)
+    ' J-054-88: a closing's zipped tape, listed by Caixa ▸ Reimprime Fechamentos, is sent to the
+    ' spool again
+    <Fact>
+    Public Sub ReimpressaoDoFechamentoVaiAoSpool()
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 120, 'TESTE CAIXA', 1, 9, '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        IO.Directory.CreateDirectory("C:/Ms/MisterChefNet/PDV/Dados/Fechamentos/Impressos")
+        IO.Directory.CreateDirectory("C:/Ms/Spool")
+        Dim fechamento As New FRM_Fechamento_Caixa_New
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     If Not fechamento.Visible Then Return
+                                     relogio.Stop()
+                                     fechamento.finaliza(True, False)
+                                     fechamento.Close()
+                                 End Sub
+        relogio.Start()
+        Respondendo(Sub() fechamento.ShowDialog())
+        relogio.Dispose()
+        Dim zip = ComCLS.ArquivoTxtFechamentoZip.Replace(".txt", ".zip")
+        Assert.True(IO.File.Exists("C:/Ms/MisterChefNet/PDV/Dados/Fechamentos/Impressos/" & zip), zip)
+        Dim spool = "C:/Ms/Spool/" & ComCLS.ArquivoTxtFechamentoZip
+        If IO.File.Exists(spool) Then IO.File.Delete(spool)
+        ' operator 1, with every right
+        Config.ConfigUsuarioCodigo = "1"
+        Dim mensagens = Tela.Abre(Of Frm_Reimpressao_Caixas)(Sub() TelaReimprimeFechamentosCaixas(False),
+            Sub(t)
+                Dim grade = CType(Tela.Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Dim ate = Date.Now.AddSeconds(10)
+                While grade.DataRowCount = 0 AndAlso Date.Now < ate
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                End While
+                Try
+                    For i = 0 To grade.DataRowCount - 1
+                        If CStr(grade.GetRowCellValue(i, "Arquivo")) = zip Then grade.FocusedRowHandle = i
+                    Next
+                    Tela.Clica(t, "btnMenuImprimir")
+                Finally
+                    ' the screen closes only through Fim
+                    Tela.Clica(t, "btnFim")
+                End Try
+            End Sub)
+        Assert.Contains("Impressao solicitada !", mensagens)
+        Assert.True(IO.File.Exists(spool), String.Join(" / ", mensagens))
+    End Sub
+
+    ' J-054-84 in ECF mode: the closing offers the day's Z reduction and asks again before it; the
+    ' Z checks the ECF's serial against the licence file, which is absent here, so the ECF is left
+    ' untouched with the program's own messages while the register's closing stays recorded
+    <Fact>
+    Public Sub FechamentoEmECFPedeReducaoZEChecaLicenca()
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 120, 'TESTE CAIXA', 1, 9, '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        IO.Directory.CreateDirectory("C:/Ms/MisterChefNet/PDV/Dados/Fechamentos/Impressos")
+        ' a register with a Bematech ECF that closes the fiscal day with the register
+        Dim modelo = Config.Config_Perifericos_Modelo_ECF, serie = Config.Config_Perifericos_Serie_ECF, emiteZ = Config.Config_Perifericos_EmitirZ_Fechamento_Caixa
+        Config.Config_Perifericos_Modelo_ECF = "BEMATECH MP4200"
+        Config.Config_Perifericos_Serie_ECF = "BE091010100011234567"
+        Config.Config_Perifericos_EmitirZ_Fechamento_Caixa = True
+        ComCLS.UsandoECF = True
+        Dim antes = If(IO.File.Exists("BemaFI32.txt"), IO.File.ReadAllText("BemaFI32.txt"), "")
+        Try
+            Dim tela As New FRM_Fechamento_Caixa_New
+            Dim fechado As Boolean
+            Dim relogio As New Timer With {.Interval = 300}
+            AddHandler relogio.Tick, Sub()
+                                         If Not tela.Visible Then Return
+                                         relogio.Stop()
+                                         fechado = tela.finaliza(True, False)
+                                         tela.Close()
+                                     End Sub
+            relogio.Start()
+            Dim mensagens = Respondendo(Sub() tela.ShowDialog(), "Redução Z")
+            relogio.Dispose()
+            Assert.True(fechado, String.Join(" / ", mensagens))
+            Assert.Equal(2, mensagens.Where(Function(m) m.Contains("Redução Z deste ECF")).Count())
+            Assert.Contains(mensagens, Function(m) m.Contains("Arquivo de licença não encontrado"))
+            Assert.Contains(mensagens, Function(m) m.Contains("Erro ao efetuar a redução Z"))
+            Assert.DoesNotContain("ReducaoZ|", If(IO.File.Exists("BemaFI32.txt"), IO.File.ReadAllText("BemaFI32.txt"), "").Substring(antes.Length))
+            Assert.Equal(1, Ambiente.Consulta("SELECT 1 FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9 AND [Finalizado] = 1").Rows.Count)
+        Finally
+            ComCLS.UsandoECF = False
+            Config.Config_Perifericos_Modelo_ECF = modelo
+            Config.Config_Perifericos_Serie_ECF = serie
+            Config.Config_Perifericos_EmitirZ_Fechamento_Caixa = emiteZ
+        End Try
+    End Sub
+
+    ' runs acao, answering each message box with its default button (the screens stay open), and
+    ' Yes to those whose text holds sim
+    Private Shared Function Respondendo(ByVal acao As Action, Optional ByVal sim As String = Nothing) As List(Of String)
         Dim textos As New List(Of String)
         Dim fechador As New Timer With {.Interval = 300}
         AddHandler fechador.Tick, Sub()
                                       For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
                                           textos.Add(String.Join("|", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
                                           ' the default button, as Enter answers it
-                                          If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.Close()
+                                          Dim yes = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)
+                                          If sim IsNot Nothing AndAlso yes IsNot Nothing AndAlso textos.Last().Contains(sim) Then
+                                              yes.PerformClick()
+                                          ElseIf f.AcceptButton IsNot Nothing Then
+                                              f.AcceptButton.PerformClick()
+                                          Else
+                                              f.Close()
+                                          End If
                                       Next
                                   End Sub
         fechador.Start()
