@@ -109,6 +109,7 @@ Public Class NFeTests
         Finally
             ' the seeded settings row again: its flags at the bit columns' default 0, as the program reads them (a NULL flag stops the next NF-e)
             Ambiente.Consulta("UPDATE [NFe] SET [ImpressaoRetratoDanfe] = 0, [Homologacao] = 0, [VersaoEmissor] = NULL, [VersaoLayout] = NULL, [NaturezaOp] = NULL, [AssinarXMLNFe] = 0, [ApresentarTextoLeiOlhoNoImposto_NFe] = 0, [Serie] = NULL; DELETE FROM [IBGE UF] WHERE [Sigla UF] = 'SP'; DELETE FROM [IBGE Municipio] WHERE [Codigo IBGE] = 3550308; " &
+                              "INSERT INTO [IBGE UF] ([Codigo IBGE], [Sigla UF], [NOME UF]) VALUES (35, 'SP', 'SÃO PAULO'); " & ' the schema's seeded state again (the registers' state combos list it)
                               "UPDATE [Lojas] SET [CNPJ] = NULL, [Endereço] = NULL, [Número] = NULL, [Bairro] = NULL, " &
                               "[CEP] = NULL, [DDD] = NULL, [Telefone] = NULL, [Inscrição Estadual] = NULL, [SERIE] = NULL, [NOMECERTIFICADO] = NULL, [Num_NFe_Atual] = NULL WHERE [Código Loja] = 1")
             ' certmgr removes a certificate by the unique hash its list shows

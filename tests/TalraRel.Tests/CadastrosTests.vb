@@ -94,6 +94,9 @@ Public Class CadastrosTests
     ' J-054-18 Cadastros ▸ Fornecedores: a new supplier without a name is not saved; the screen says why
     <Fact>
     Public Sub FornecedorSemNomeRecusado()
+        ' the licence's state, as a passed licence check leaves it: the screen shows each supplier
+        ' with that state by default (with none, it picks the first city of an empty list)
+        Config.ConfigEstado = "SP"
         Dim antes = CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [Fornecedores]").Rows(0)(0))
         Dim mensagens = Tela.Abre(Of FRM_Cadastro_Fornecedor)(
             Sub() FuncoesDados.TelaCadastroFornecedor(False, False),
