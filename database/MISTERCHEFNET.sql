@@ -12236,9 +12236,29 @@ INSERT INTO [Lojas] ([Loja], [Data Atualização], [Código Loja], [NOME LOJA], 
 VALUES (@CodigoLoja, GETDATE(), @CodigoLoja, @NomeLoja, @Operador, @TaxaFranquia, @TaxaPropaganda, @Endereco, @Bairro, @Cidade, @Estado, @CEP, @DDI, @Pais, @DDD, @Telefone, @Fax, @CNPJ, @InscricaoEstadual, @InscricaoMunicipal, @Contato, @Email, @Observacao, @EnderecoWebservice, @Numero, @Complemento, @RazaoSocial, @Ambiente, @Metragem, @DataAbertura, @VencimentoContrato, @IBGECidade, @IBGEEstado, @CRT, @UsaFLI, @ModeloLoja, @CodigoArea, @CRCContador, @NFeSerie, @NFeNumeroAtual, @NFeCertificado, @AliquotaSN, @CNAE, @ReceberEmail, @NomeAgenciaBancaria, @CodigoBanco, @AgenciaBancaria, @DigitoAgencia, @ContaCorrente, @DigitoContaCorrente, @NomeProprietarioContaCorrente, @DocIdentificacaoProprietarioConta, @Central)
 GO
 CREATE PROCEDURE [LOJAS_Listar]
-@Código_Loja int = NULL
+@COD_LOJA int = NULL,
+@NM_LOJA varchar(100) = NULL,
+@DESC_MODELO varchar(50) = NULL,
+@DESC_AREA varchar(100) = NULL,
+@UF varchar(50) = NULL,
+@DDD varchar(100) = NULL,
+@TELEFONE varchar(20) = NULL,
+@CIDADE varchar(100) = NULL
 AS
-SELECT * FROM [Lojas] WHERE (@Código_Loja IS NULL OR [Código Loja] = @Código_Loja)
+-- the stores with their model and area (the store mix and the store search read CODIGO, NOME, MODELO, ID_MODELOLOJA, AREA, ID_MIX)
+SELECT l.[Código Loja] AS [CODIGO], l.[NOME LOJA] AS [NOME], l.[DDD], l.[Telefone], l.[Estado], l.[Cidade], m.[MODELOLOJA] AS [MODELO], l.[ID_MODELOLOJA], a.[NOME_AREA] AS [AREA], l.[ID_MIX]
+FROM [Lojas] l
+LEFT JOIN [Modelo_Loja] m ON m.[Id_ModeloLoja] = l.[ID_MODELOLOJA]
+LEFT JOIN [Area_Loja] a ON a.[Codigo_Area] = l.[CODIGO_AREA]
+WHERE (@COD_LOJA IS NULL OR l.[Código Loja] = @COD_LOJA)
+  AND (@NM_LOJA IS NULL OR l.[NOME LOJA] LIKE '%' + @NM_LOJA + '%')
+  AND (@DESC_MODELO IS NULL OR m.[MODELOLOJA] LIKE '%' + @DESC_MODELO + '%')
+  AND (@DESC_AREA IS NULL OR a.[NOME_AREA] LIKE '%' + @DESC_AREA + '%')
+  AND (@UF IS NULL OR l.[Estado] = @UF)
+  AND (@DDD IS NULL OR l.[DDD] = @DDD)
+  AND (@TELEFONE IS NULL OR l.[Telefone] LIKE '%' + @TELEFONE + '%')
+  AND (@CIDADE IS NULL OR l.[Cidade] LIKE '%' + @CIDADE + '%')
+ORDER BY l.[Código Loja]
 GO
 CREATE PROCEDURE [Lojas_Seleciona_Ambiente]
 @CodigoLoja int = 0,

@@ -295,6 +295,32 @@ Public Class Cadastros2Tests
         Assert.Equal("TESTE I27 GRUPO", CStr(linha.Rows(0)("GRUPO")))
     End Sub
 
+    ' J-054-24 Cadastros ▸ Lojas ▸ Mix ▸ Lojas: a store of a model (typed by code, Enter) gets a
+    ' group picked from the list in its own mix, which the store then points at
+    <Fact>
+    Public Sub MixDaLojaRecebeGrupo()
+        Produto(99127107, "TESTE I27 CHA", "4")
+        Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Descrição], [Grupo], [Loja]) VALUES ('TESTE I27 GRUPO', 'GRUPO', 1)")
+        Ambiente.Consulta("INSERT INTO [Modelo_Loja] ([Id_ModeloLoja], [Codigo], [MODELOLOJA], [Descricao]) VALUES ('99127', 99127, 'TESTE I27 MIX', 'MODELO DO TESTE')")
+        Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Nome Loja], [ID_MODELOLOJA]) VALUES (99127, 'TESTE I27 LOJA', '99127')")
+        Dim mensagens = Tela.Abre(Of FRM_MIX_LOJA)(
+            Sub() FuncoesDados.TelaCadastroMixLoja(False, False),
+            Sub(t)
+                CType(Tela.Membro(t, "txtLoja"), Control).Text = "99127"
+                Tecla(t, "txtLoja_KeyDown", "txtLoja", Keys.Enter)
+                Assert.Equal("TESTE I27 MIX", CType(Tela.Membro(t, "txtModelo"), Control).Text)
+                EscolheNaLista("Grupo", "TESTE I27 GRUPO")
+                Tela.Clica(t, "BbMenuAddGrupo")
+                Dim grade = CType(Tela.Membro(t, "grdMixLoja"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Assert.Contains("TESTE I27 CHA", Enumerable.Range(0, grade.DataRowCount).Select(Function(i) Convert.ToString(grade.GetRowCellValue(i, "Nome Produto"))))
+            End Sub)
+        Assert.Empty(mensagens)
+        Dim linha = Ambiente.Consulta("SELECT m.[GRUPO], m.[ID_MIX], l.[ID_MIX] FROM [MIX_MODELO_LOJA] m JOIN [Lojas] l ON l.[Código Loja] = m.[Código Loja] WHERE m.[Código Loja] = 99127 AND m.[Código Produto] = 99127107")
+        Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal("TESTE I27 GRUPO", CStr(linha.Rows(0)(0)))
+        Assert.Equal(CInt(linha.Rows(0)(1)), CInt(linha.Rows(0)(2)))
+    End Sub
+
     ' J-054-29 Produtos ▸ Combo: a combo with its discount and a subgroup of two items (all of its
     ' products) is saved in the store
     <Fact>
