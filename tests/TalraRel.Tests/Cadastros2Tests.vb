@@ -548,6 +548,39 @@ Public Class Cadastros2Tests
         Assert.Equal("Erro ao importar clientes!", mensagens.Last())
     End Sub
 
+    ' J-054-150 Manutenção ▸ Importação ▸ Tabela de Produtos: the store's product file is fetched from
+    ' the head office's FTP folder of the store and unzipped as the customers' is; unlike theirs, a
+    ' file that cannot be linked is thrown away and a new export asked for, as its code does
+    <Fact>
+    Public Sub ImportacaoProdutosDescartaArquivoIlegivel()
+        Dim raiz = IO.Path.Combine(Ambiente.Pasta, "ftp27p")
+        Dim pastaLoja = IO.Path.Combine(raiz, "database/TESTEI27/1")
+        IO.Directory.CreateDirectory(pastaLoja)
+        Dim origem = IO.Path.Combine(raiz, "origem")
+        IO.Directory.CreateDirectory(origem)
+        IO.File.WriteAllBytes(IO.Path.Combine(origem, "LJ00000001.mdb"), Enumerable.Range(0, 4096).Select(Function(i) CByte(i Mod 251)).ToArray())
+        Assert.True(ClassesMisterChefNet.ZipHelper.ZipaArquivo(pastaLoja & "/", "LJ00000001.zip", origem & "/", "LJ00000001.mdb", CStr(FuncoesDados.ConfigSenhaZip)))
+        ' the share \\<PC>\CadastrosMs is C:\Ms\MisterChefNet\Dados\Cadastros, whose Recebidos the job makes first (./start links
+        ' the two); here the share is a folder of the working folder, so its Recebidos is made as the job's own
+        Dim recebidos = IO.Path.Combine(Ambiente.Pasta, Environment.MachineName & "/CadastrosMs/Recebidos")
+        IO.Directory.CreateDirectory(recebidos)
+        IO.File.AppendAllLines(IO.Path.Combine(Ambiente.Pasta, "C:/Ms/dravedex/dravedex.ini"), {"[FTP]", "Site=127.0.0.1", "Usuario=loja", "Senha=loja"})
+        Dim diretorio = Licenca_DiretorioSite
+        Licenca_DiretorioSite = "TESTEI27"
+        Dim ftp = Task.Run(Function() Global.Ftp.Servidor.Iniciar(raiz, 21, "loja", "loja")).Result
+        Dim mensagens As List(Of String)
+        Try
+            mensagens = Respondendo(Sub() FuncoesDados.TelaImportaProduto(False))
+        Finally
+            Task.Run(Sub() ftp.StopAsync(Threading.CancellationToken.None).Wait()).Wait()
+            Licenca_DiretorioSite = diretorio
+        End Try
+        Assert.False(IO.File.Exists(IO.Path.Combine(pastaLoja, "LJ00000001.zip")), String.Join(" / ", mensagens))
+        Assert.False(IO.File.Exists(IO.Path.Combine(recebidos, "LJ00000001.zip")), String.Join(" / ", mensagens))
+        Assert.False(IO.File.Exists(IO.Path.Combine(recebidos, "LJ00000001.mdb")), String.Join(" / ", mensagens))
+        Assert.Equal("Ocorreu um erro com a importação dos produtos, solicite uma nova exportação a central !", mensagens.Last())
+    End Sub
+
     ' J-054-149 Manutenção ▸ Exportação ▸ Cadastro de Clientes: the store is ticked and its customer
     ' file is started from the empty Access template; the template cannot be opened here, which ends
     ' the export as its code handles it
