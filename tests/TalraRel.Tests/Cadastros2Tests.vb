@@ -321,6 +321,26 @@ Public Class Cadastros2Tests
         Assert.Equal(CInt(linha.Rows(0)(1)), CInt(linha.Rows(0)(2)))
     End Sub
 
+    ' Produtos ▸ Fidelidade Web: an offer redeemed on a sale (a tenth off for 30 points) takes its
+    ' percent of the sale's items less the combos' discount, and its points, as the sale screens ask
+    <Fact>
+    Public Sub ResgateDeOfertaDescontaDaVenda()
+        Dim venda = Guid.NewGuid()
+        Dim web = ClassesMisterChefNet.Configuracoes.Config.Config_Fidelidade_FidelidadeWeb
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([MESA], [Quantidade], [Preço], [guidVenda]) VALUES (99127, 2, 25, '" & venda.ToString() & "')")
+        Ambiente.Consulta("INSERT INTO [FidelidadeOfertaResgate] ([GuidVenda], [IdOferta], [Contador], [PontoTroca], [DescontoTroca], [ValorTroca]) VALUES ('" & venda.ToString() & "', 'TESTE I27', 1, 30, 10, 0)")
+        Try
+            ClassesMisterChefNet.Configuracoes.Config.Config_Fidelidade_FidelidadeWeb = True
+            FuncoesDados.ComCLS.VerificaOfertaFidelidade(venda, 10D)
+            Assert.Equal(4D, FuncoesDados.ComCLS.DescontoTrocaFidelidade)
+            Assert.Equal(30, FuncoesDados.ComCLS.PontosResgate)
+        Finally
+            ClassesMisterChefNet.Configuracoes.Config.Config_Fidelidade_FidelidadeWeb = web
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [guidVenda] = '" & venda.ToString() & "'")
+            Ambiente.Consulta("DELETE FROM [FidelidadeOfertaResgate] WHERE [GuidVenda] = '" & venda.ToString() & "'")
+        End Try
+    End Sub
+
     ' J-054-29 Produtos ▸ Combo: a combo with its discount and a subgroup of two items (all of its
     ' products) is saved in the store
     <Fact>
