@@ -295,6 +295,52 @@ Public Class Cadastros2Tests
         Assert.Equal("TESTE I27 GRUPO", CStr(linha.Rows(0)("GRUPO")))
     End Sub
 
+    ' J-054-24 Cadastros ▸ Lojas ▸ Mix ▸ Lojas: a store of a model (typed by code, Enter) gets a
+    ' group picked from the list in its own mix, which the store then points at
+    <Fact>
+    Public Sub MixDaLojaRecebeGrupo()
+        Produto(99127107, "TESTE I27 CHA", "4")
+        Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Descrição], [Grupo], [Loja]) VALUES ('TESTE I27 GRUPO', 'GRUPO', 1)")
+        Ambiente.Consulta("INSERT INTO [Modelo_Loja] ([Id_ModeloLoja], [Codigo], [MODELOLOJA], [Descricao]) VALUES ('99127', 99127, 'TESTE I27 MIX', 'MODELO DO TESTE')")
+        Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Nome Loja], [ID_MODELOLOJA]) VALUES (99127, 'TESTE I27 LOJA', '99127')")
+        Dim mensagens = Tela.Abre(Of FRM_MIX_LOJA)(
+            Sub() FuncoesDados.TelaCadastroMixLoja(False, False),
+            Sub(t)
+                CType(Tela.Membro(t, "txtLoja"), Control).Text = "99127"
+                Tecla(t, "txtLoja_KeyDown", "txtLoja", Keys.Enter)
+                Assert.Equal("TESTE I27 MIX", CType(Tela.Membro(t, "txtModelo"), Control).Text)
+                EscolheNaLista("Grupo", "TESTE I27 GRUPO")
+                Tela.Clica(t, "BbMenuAddGrupo")
+                Dim grade = CType(Tela.Membro(t, "grdMixLoja"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Assert.Contains("TESTE I27 CHA", Enumerable.Range(0, grade.DataRowCount).Select(Function(i) Convert.ToString(grade.GetRowCellValue(i, "Nome Produto"))))
+            End Sub)
+        Assert.Empty(mensagens)
+        Dim linha = Ambiente.Consulta("SELECT m.[GRUPO], m.[ID_MIX], l.[ID_MIX] FROM [MIX_MODELO_LOJA] m JOIN [Lojas] l ON l.[Código Loja] = m.[Código Loja] WHERE m.[Código Loja] = 99127 AND m.[Código Produto] = 99127107")
+        Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal("TESTE I27 GRUPO", CStr(linha.Rows(0)(0)))
+        Assert.Equal(CInt(linha.Rows(0)(1)), CInt(linha.Rows(0)(2)))
+    End Sub
+
+    ' Produtos ▸ Fidelidade Web: an offer redeemed on a sale (a tenth off for 30 points) takes its
+    ' percent of the sale's items less the combos' discount, and its points, as the sale screens ask
+    <Fact>
+    Public Sub ResgateDeOfertaDescontaDaVenda()
+        Dim venda = Guid.NewGuid()
+        Dim web = ClassesMisterChefNet.Configuracoes.Config.Config_Fidelidade_FidelidadeWeb
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([MESA], [Quantidade], [Preço], [guidVenda]) VALUES (99127, 2, 25, '" & venda.ToString() & "')")
+        Ambiente.Consulta("INSERT INTO [FidelidadeOfertaResgate] ([GuidVenda], [IdOferta], [Contador], [PontoTroca], [DescontoTroca], [ValorTroca]) VALUES ('" & venda.ToString() & "', 'TESTE I27', 1, 30, 10, 0)")
+        Try
+            ClassesMisterChefNet.Configuracoes.Config.Config_Fidelidade_FidelidadeWeb = True
+            FuncoesDados.ComCLS.VerificaOfertaFidelidade(venda, 10D)
+            Assert.Equal(4D, FuncoesDados.ComCLS.DescontoTrocaFidelidade)
+            Assert.Equal(30, FuncoesDados.ComCLS.PontosResgate)
+        Finally
+            ClassesMisterChefNet.Configuracoes.Config.Config_Fidelidade_FidelidadeWeb = web
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [guidVenda] = '" & venda.ToString() & "'")
+            Ambiente.Consulta("DELETE FROM [FidelidadeOfertaResgate] WHERE [GuidVenda] = '" & venda.ToString() & "'")
+        End Try
+    End Sub
+
     ' J-054-29 Produtos ▸ Combo: a combo with its discount and a subgroup of two items (all of its
     ' products) is saved in the store
     <Fact>
@@ -520,6 +566,39 @@ Public Class Cadastros2Tests
         Assert.Equal(4096L, New IO.FileInfo(recebidos).Length)
         Assert.Contains("OleDb is not implemented", mensagens(0))
         Assert.Equal("Erro ao importar clientes!", mensagens.Last())
+    End Sub
+
+    ' J-054-150 Manutenção ▸ Importação ▸ Tabela de Produtos: the store's product file is fetched from
+    ' the head office's FTP folder of the store and unzipped as the customers' is; unlike theirs, a
+    ' file that cannot be linked is thrown away and a new export asked for, as its code does
+    <Fact>
+    Public Sub ImportacaoProdutosDescartaArquivoIlegivel()
+        Dim raiz = IO.Path.Combine(Ambiente.Pasta, "ftp27p")
+        Dim pastaLoja = IO.Path.Combine(raiz, "database/TESTEI27/1")
+        IO.Directory.CreateDirectory(pastaLoja)
+        Dim origem = IO.Path.Combine(raiz, "origem")
+        IO.Directory.CreateDirectory(origem)
+        IO.File.WriteAllBytes(IO.Path.Combine(origem, "LJ00000001.mdb"), Enumerable.Range(0, 4096).Select(Function(i) CByte(i Mod 251)).ToArray())
+        Assert.True(ClassesMisterChefNet.ZipHelper.ZipaArquivo(pastaLoja & "/", "LJ00000001.zip", origem & "/", "LJ00000001.mdb", CStr(FuncoesDados.ConfigSenhaZip)))
+        ' the share \\<PC>\CadastrosMs is C:\Ms\MisterChefNet\Dados\Cadastros, whose Recebidos the job makes first (./start links
+        ' the two); here the share is a folder of the working folder, so its Recebidos is made as the job's own
+        Dim recebidos = IO.Path.Combine(Ambiente.Pasta, Environment.MachineName & "/CadastrosMs/Recebidos")
+        IO.Directory.CreateDirectory(recebidos)
+        IO.File.AppendAllLines(IO.Path.Combine(Ambiente.Pasta, "C:/Ms/dravedex/dravedex.ini"), {"[FTP]", "Site=127.0.0.1", "Usuario=loja", "Senha=loja"})
+        Dim diretorio = Licenca_DiretorioSite
+        Licenca_DiretorioSite = "TESTEI27"
+        Dim ftp = Task.Run(Function() Global.Ftp.Servidor.Iniciar(raiz, 21, "loja", "loja")).Result
+        Dim mensagens As List(Of String)
+        Try
+            mensagens = Respondendo(Sub() FuncoesDados.TelaImportaProduto(False))
+        Finally
+            Task.Run(Sub() ftp.StopAsync(Threading.CancellationToken.None).Wait()).Wait()
+            Licenca_DiretorioSite = diretorio
+        End Try
+        Assert.False(IO.File.Exists(IO.Path.Combine(pastaLoja, "LJ00000001.zip")), String.Join(" / ", mensagens))
+        Assert.False(IO.File.Exists(IO.Path.Combine(recebidos, "LJ00000001.zip")), String.Join(" / ", mensagens))
+        Assert.False(IO.File.Exists(IO.Path.Combine(recebidos, "LJ00000001.mdb")), String.Join(" / ", mensagens))
+        Assert.Equal("Ocorreu um erro com a importação dos produtos, solicite uma nova exportação a central !", mensagens.Last())
     End Sub
 
     ' J-054-149 Manutenção ▸ Exportação ▸ Cadastro de Clientes: the store is ticked and its customer
