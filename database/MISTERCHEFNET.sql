@@ -3441,19 +3441,19 @@ CREATE TABLE [Folha_Inventario] (
 GO
 CREATE TABLE [folha_Inventario_Local] (
 [deletar] bit NULL DEFAULT 0,
-[saida_transferencia_loja] int NULL,
+[saida_transferencia_loja] decimal(18,4) NULL,
 [codigo_produto] int NULL,
 [data] datetime NULL,
 [loja] int NULL,
-[entrada_transferencia_loja] int NULL,
+[entrada_transferencia_loja] decimal(18,4) NULL,
 [Inventariado] bit NULL DEFAULT 0,
-[inventario] varchar(100) NULL,
+[inventario] decimal(18,4) NULL,
 [contador] int IDENTITY(1,1) NOT NULL,
-[venda] bit NULL DEFAULT 0,
-[Entrada] bit NULL DEFAULT 0,
+[venda] decimal(18,4) NULL,
+[Entrada] decimal(18,4) NULL,
 [Custo] decimal(18,4) NULL,
-[saida_almoxarifado] bit NULL DEFAULT 0,
-[desperdicio] bit NULL DEFAULT 0,
+[saida_almoxarifado] decimal(18,4) NULL,
+[desperdicio] decimal(18,4) NULL,
 [ajuste] varchar(100) NULL,
 [custo_medio] decimal(18,4) NULL,
 [saldo_inicial] decimal(18,4) NULL,
@@ -3859,7 +3859,15 @@ CREATE TABLE [Inventario Numeros] (
 )
 GO
 CREATE TABLE [Inventario Local] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código Produto] float NULL,
+[Quantidade Contada] decimal(18,4) NULL,
+[Operador] varchar(100) NULL,
+[Data] datetime NULL,
+[Motivo] varchar(255) NULL,
+[Data Operação] datetime NULL,
+[Marcar] bit NULL DEFAULT 0,
+[Unidade] varchar(100) NULL
 )
 GO
 CREATE TABLE [Inventario Pendente] (
@@ -5521,7 +5529,10 @@ CREATE TABLE [Pedidos Compras Entregues] (
 [COFINS Aliquota Percentual] decimal(18,4) NULL,
 [COFINS Aliquota Valor] decimal(18,4) NULL,
 [COFINS Base Calculo] decimal(18,4) NULL,
-[COFINS Valor] decimal(18,4) NULL
+[COFINS Valor] decimal(18,4) NULL,
+[Data Delete] datetime NULL,
+[Operador Delete] varchar(100) NULL,
+[Motivo Delete] varchar(255) NULL
 )
 GO
 CREATE TABLE [Pedidos Recebidos Central Entrega] (
