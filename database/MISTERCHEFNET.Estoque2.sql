@@ -148,3 +148,93 @@ AS
 -- the store's current purchase price written on the imported till's sold items of the product
 UPDATE [Produto Local] SET [Preço Compra] = @Preço_Compra WHERE [Código Produto] = @Código_Produto AND [Loja] = @Loja
 GO
+CREATE PROCEDURE [Pagamento_Seleciona_Especiais]
+@Mesa int = NULL,
+@Loja int = NULL
+AS
+-- the special items of an account being paid: the components shown in the sale ([Exibir Venda])
+-- of its composed items, each for the item's quantity, at no price of their own (the composed
+-- item carries it), with the component's tax data of the store, for the receipt's composition lines
+SELECT C.[Código Composição] AS [Código Produto], E.[Nome Produto], CAST(M.[Quantidade] * C.[Quantidade] AS decimal(18,4)) AS [Quantidade], E.[Unidade],
+E.[Grupo], E.[Subgrupo], CAST(0 AS decimal(18,4)) AS [Preço], E.[Fornecedor], E.[Não exibir no cardápio] AS [Não Exibir no Cardápio],
+M.[Contador Inteiros], M.[Local Impressão], M.[Cobrar Serviço], M.[Terminal], E.[Produto Composto], E.[Imposto], E.[Tributo],
+E.[Preço Compra], E.[Pesável], E.[Dividido por], E.[CST_PIS], E.[PIS_Tipo_Calculo] AS [PIS_TIPO_CALCULO], E.[PIS_valor] AS [PIS_VALOR], E.[PIS],
+E.[TIPO_ITEM], E.[CST_COFINS], E.[COFINS_TIPO_CALCULO], E.[COFINS_VALOR], E.[COFINS], ISNULL(E.[PER_REDUCAO_BC_ICMS], 0) AS [PER_REDUCAO_BC_ICMS],
+E.[CSOSN], E.[CST], E.[CFOP_Venda] AS [CFOP], CAST(0 AS bit) AS [ProdutoHappyHour],
+CAST(0 AS decimal(18,4)) AS [ValorUnitario], CAST(0 AS decimal(18,4)) AS [ValorLiquido], CAST(0 AS decimal(18,4)) AS [Desconto], CAST(0 AS decimal(18,4)) AS [Acrescimo],
+CAST(0 AS decimal(18,4)) AS [BaseCalculoICMS], CAST(0 AS decimal(18,4)) AS [ValorICMS], CAST(0 AS decimal(18,4)) AS [BaseCalculoPIS],
+CAST(0 AS decimal(18,4)) AS [ValorPIS], CAST(0 AS decimal(18,4)) AS [BaseCalculoCOFINS], CAST(0 AS decimal(18,4)) AS [ValorCOFINS]
+FROM [Movimentação] M
+INNER JOIN [Composições] C ON C.[Código Composto] = M.[Código Produto] AND C.[LOJA] = @Loja AND ISNULL(C.[Exibir Venda], 0) = 1
+LEFT JOIN [Estoque] E ON E.[Código Produto] = C.[Código Composição] AND E.[Loja] = @Loja
+WHERE M.[MESA] = @Mesa AND ISNULL(M.[ItemCancelado], 0) = 0
+ORDER BY M.[Contador Unico], E.[Nome Produto]
+GO
+CREATE PROCEDURE [SelecionaInformacoesCupom]
+@COO int = NULL,
+@Nº_Serie_ECF varchar(100) = NULL
+AS
+-- the header of the fiscal receipt @COO printed by the ECF of serial @Nº_Serie_ECF: its total,
+-- store and day, for the cancellation account recorded when its payment failed
+SELECT TOP 1 [Total Documento] AS [Valor], [Nº Loja], ISNULL([DataCaixa], [DATA MOVIMENTO]) AS [Data], [Nº Serie ECF], [coo] AS [COO]
+FROM [ECF Log Local] WHERE [coo] = @COO AND [Nº Serie ECF] = @Nº_Serie_ECF
+ORDER BY [DATA MOVIMENTO] DESC
+GO
+CREATE PROCEDURE [SelecionaInformacoesItemCupom]
+@COO int = NULL,
+@Nº_Serie_ECF varchar(100) = NULL
+AS
+-- the items of the fiscal receipt @COO of the ECF of serial @Nº_Serie_ECF, in their order
+SELECT [Numero Item], [Código Item], [Nome Item], [Quantidade], [Valor Unitario], [Data Movimento] AS [Data], [Nº Loja]
+FROM [ECF Item Log Local] WHERE [COO] = @COO AND [Nº Serie ECF] = @Nº_Serie_ECF
+ORDER BY [Numero Item]
+GO
+-- The counter's pending orders are the account items (Movimentação) left under a counter coupon
+-- (Nº Cupom Balcão) and a name (Nome Balcão Pendente), as the ToPay orders are written
+CREATE VIEW [Balcao Pendente] AS
+SELECT [MESA], [Contador Inteiros], [Código Produto], [Impresso], [Nome Produto], [Preço], [Quantidade], [Unidade], [AcrescimoFracionado],
+  [guidVenda] AS [GuidVenda], [Nome Balcão Pendente], [Nº Cupom Balcão], [Preço Original], [Subgrupo], [Valor Desconto],
+  [cpfSocioTorcedor], [descontoSocioTorcedor]
+FROM [Movimentação] WHERE [Nº Cupom Balcão] IS NOT NULL AND ISNULL([ItemCancelado], 0) = 0
+GO
+CREATE PROCEDURE [Balcao_Pendente]
+@Nº_Cupom_Balcão int = NULL,
+@Nome_Balcão_Pendente varchar(100) = NULL,
+@Mesa_Destino int = NULL,
+@Mesa_Origem int = NULL
+AS
+-- the counter's order (the items of @Mesa_Origem) is left pending under the coupon and name: its
+-- items move to @Mesa_Destino, the place the pending orders wait in
+UPDATE [Movimentação] SET [Nº Cupom Balcão] = @Nº_Cupom_Balcão, [Nome Balcão Pendente] = @Nome_Balcão_Pendente,
+  [Mesa Antes Tranferencia] = [MESA], [MESA] = @Mesa_Destino
+WHERE [MESA] = @Mesa_Origem
+GO
+CREATE PROCEDURE [Balcao_Pendente_F8]
+@Nº_Cupom_Balcão int = NULL
+AS
+-- how many items the pending counter coupon holds (0: no such pending order) and its name
+SELECT COUNT(*) AS [Rows], MAX([Nome Balcão Pendente]) AS [Nome Balcão Pendente]
+FROM [Balcao Pendente] WHERE [Nº Cupom Balcão] = @Nº_Cupom_Balcão
+GO
+CREATE PROCEDURE [Balcao_Pendente_Muda_Mesa]
+@Nº_Cupom_Balcão int = NULL,
+@Mesa_Destino int = NULL
+AS
+-- the pending counter coupon's items move to @Mesa_Destino (the counter taking it up, or back to waiting)
+UPDATE [Movimentação] SET [Mesa Antes Tranferencia] = [MESA], [MESA] = @Mesa_Destino
+WHERE [Nº Cupom Balcão] = @Nº_Cupom_Balcão AND ISNULL([ItemCancelado], 0) = 0
+GO
+CREATE PROCEDURE [Balcao_Pendente_ToPay]
+AS
+-- how many orders of the ToPay integration wait at the counter
+SELECT COUNT(DISTINCT [Nº Cupom Balcão]) AS [Pedidos] FROM [Balcao Pendente] WHERE [Nome Balcão Pendente] = 'CLIENTE TOPAY'
+GO
+CREATE PROCEDURE [Balcao_Arruma_Pendente]
+@Mesa_Balcao int = NULL,
+@Mesa_Destino int = NULL
+AS
+-- the items of a pending order left on the terminal's counter (@Mesa_Balcao, the terminal's
+-- number negated) go back to @Mesa_Destino
+UPDATE [Movimentação] SET [Mesa Antes Tranferencia] = [MESA], [MESA] = @Mesa_Destino
+WHERE [MESA] = @Mesa_Balcao AND [Nº Cupom Balcão] IS NOT NULL
+GO

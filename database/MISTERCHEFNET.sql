@@ -257,34 +257,6 @@ CREATE TABLE [Bairros] (
 [GUID] varchar(50) NULL
 )
 GO
-CREATE TABLE [Balcao Pendente] (
-[Contador Inteiros] int NULL,
-[Código Produto] float NULL,
-[Impresso] bit NULL DEFAULT 0,
-[Nome Produto] varchar(100) NULL,
-[Preço] decimal(18,4) NULL,
-[Quantidade] decimal(18,4) NULL,
-[Unidade] varchar(100) NULL,
-[AcrescimoFracionado] decimal(18,4) NULL,
-[GuidVenda] varchar(50) NULL,
-[Nome Balcão Pendente] varchar(100) NULL,
-[Nº Cupom Balcão] int NULL,
-[Preço Original] decimal(18,4) NULL,
-[Subgrupo] varchar(100) NULL,
-[Valor Desconto] decimal(18,4) NULL,
-[cpfSocioTorcedor] varchar(20) NULL,
-[descontoSocioTorcedor] decimal(18,4) NULL,
-[Cupom] decimal(18,4) NULL,
-[arz Destino] decimal(18,4) NULL,
-[Cupom Tela Balcao] decimal(18,4) NULL,
-[Then] varchar(100) NULL,
-[arz Numero Cupom] decimal(18,4) NULL,
-[Tipo Busca] int NULL,
-[Busca Input] varchar(100) NULL,
-[Texto Busca] varchar(255) NULL,
-[Tipofiltro] bit NULL DEFAULT 0
-)
-GO
 CREATE TABLE [BancosBacen] (
 [Descricao] varchar(255) NULL,
 [Codigo] int NULL
