@@ -257,34 +257,6 @@ CREATE TABLE [Bairros] (
 [GUID] varchar(50) NULL
 )
 GO
-CREATE TABLE [Balcao Pendente] (
-[Contador Inteiros] int NULL,
-[Código Produto] float NULL,
-[Impresso] bit NULL DEFAULT 0,
-[Nome Produto] varchar(100) NULL,
-[Preço] decimal(18,4) NULL,
-[Quantidade] decimal(18,4) NULL,
-[Unidade] varchar(100) NULL,
-[AcrescimoFracionado] decimal(18,4) NULL,
-[GuidVenda] varchar(50) NULL,
-[Nome Balcão Pendente] varchar(100) NULL,
-[Nº Cupom Balcão] int NULL,
-[Preço Original] decimal(18,4) NULL,
-[Subgrupo] varchar(100) NULL,
-[Valor Desconto] decimal(18,4) NULL,
-[cpfSocioTorcedor] varchar(20) NULL,
-[descontoSocioTorcedor] decimal(18,4) NULL,
-[Cupom] decimal(18,4) NULL,
-[arz Destino] decimal(18,4) NULL,
-[Cupom Tela Balcao] decimal(18,4) NULL,
-[Then] varchar(100) NULL,
-[arz Numero Cupom] decimal(18,4) NULL,
-[Tipo Busca] int NULL,
-[Busca Input] varchar(100) NULL,
-[Texto Busca] varchar(255) NULL,
-[Tipofiltro] bit NULL DEFAULT 0
-)
-GO
 CREATE TABLE [BancosBacen] (
 [Descricao] varchar(255) NULL,
 [Codigo] int NULL
@@ -3470,19 +3442,19 @@ CREATE TABLE [Folha_Inventario] (
 GO
 CREATE TABLE [folha_Inventario_Local] (
 [deletar] bit NULL DEFAULT 0,
-[saida_transferencia_loja] int NULL,
+[saida_transferencia_loja] decimal(18,4) NULL,
 [codigo_produto] int NULL,
 [data] datetime NULL,
 [loja] int NULL,
-[entrada_transferencia_loja] int NULL,
+[entrada_transferencia_loja] decimal(18,4) NULL,
 [Inventariado] bit NULL DEFAULT 0,
-[inventario] varchar(100) NULL,
+[inventario] decimal(18,4) NULL,
 [contador] int IDENTITY(1,1) NOT NULL,
-[venda] bit NULL DEFAULT 0,
-[Entrada] bit NULL DEFAULT 0,
+[venda] decimal(18,4) NULL,
+[Entrada] decimal(18,4) NULL,
 [Custo] decimal(18,4) NULL,
-[saida_almoxarifado] bit NULL DEFAULT 0,
-[desperdicio] bit NULL DEFAULT 0,
+[saida_almoxarifado] decimal(18,4) NULL,
+[desperdicio] decimal(18,4) NULL,
 [ajuste] varchar(100) NULL,
 [custo_medio] decimal(18,4) NULL,
 [saldo_inicial] decimal(18,4) NULL,
@@ -3888,7 +3860,15 @@ CREATE TABLE [Inventario Numeros] (
 )
 GO
 CREATE TABLE [Inventario Local] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código Produto] float NULL,
+[Quantidade Contada] decimal(18,4) NULL,
+[Operador] varchar(100) NULL,
+[Data] datetime NULL,
+[Motivo] varchar(255) NULL,
+[Data Operação] datetime NULL,
+[Marcar] bit NULL DEFAULT 0,
+[Unidade] varchar(100) NULL
 )
 GO
 CREATE TABLE [Inventario Pendente] (
@@ -5558,7 +5538,10 @@ CREATE TABLE [Pedidos Compras Entregues] (
 [Valor Frete] decimal(18,4) NULL,
 [Valor Seguro] decimal(18,4) NULL,
 [Valor Desconto] decimal(18,4) NULL,
-[Valor Acrescimo] decimal(18,4) NULL
+[Valor Acrescimo] decimal(18,4) NULL,
+[Data Delete] datetime NULL,
+[Operador Delete] varchar(100) NULL,
+[Motivo Delete] varchar(255) NULL
 )
 GO
 CREATE TABLE [Pedidos Recebidos Central Entrega] (
