@@ -10,9 +10,11 @@ Public Class FiscalTests
     Implements IDisposable
 
     Private ReadOnly nfceAntes As DataRow
+    Private ReadOnly licencaAntes As String()
 
     Public Sub New()
         Tela.Retaguarda()
+        licencaAntes = {Config.ConfigEstado, Config.ConfigCNPJ, Config.ConfigIE, Config.ConfigProprietarioLicenca, Config.ConfigCidade, Config.ConfigEndereco, Config.ConfigNumero, Config.ConfigCEP}
         ' the licence's state, as a passed licence check leaves it
         Config.ConfigEstado = "SP"
         nfceAntes = Ambiente.Consulta("SELECT [NumeroSerie_NFCe], [NumeroNotaAtual_NFCe], [AssinarXML_NFCe], [Homologacao_NFCe] FROM [NFe]").Rows(0)
@@ -20,6 +22,8 @@ Public Class FiscalTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Ambiente.Consulta("UPDATE [NFe] SET [NumeroSerie_NFCe] = " & Valor(nfceAntes(0)) & ", [NumeroNotaAtual_NFCe] = " & Valor(nfceAntes(1)) & ", [AssinarXML_NFCe] = " & Valor(nfceAntes(2)) & ", [Homologacao_NFCe] = " & Valor(nfceAntes(3)))
+        Config.ConfigEstado = licencaAntes(0) : Config.ConfigCNPJ = licencaAntes(1) : Config.ConfigIE = licencaAntes(2) : Config.ConfigProprietarioLicenca = licencaAntes(3)
+        Config.ConfigCidade = licencaAntes(4) : Config.ConfigEndereco = licencaAntes(5) : Config.ConfigNumero = licencaAntes(6) : Config.ConfigCEP = licencaAntes(7)
         Tela.Fim()
     End Sub
 
@@ -35,18 +39,25 @@ Public Class FiscalTests
     <Fact>
     Public Sub InutilizacaoNFCeRespondida102()
         Ambiente.Consulta("UPDATE [NFe] SET [NumeroSerie_NFCe] = '1', [NumeroNotaAtual_NFCe] = 5, [AssinarXML_NFCe] = 0, [Homologacao_NFCe] = 1")
+        ' the store's CNPJ and state code, which the request carries
+        Dim lojaAntes = Ambiente.Consulta("SELECT [CNPJ], [IBGE Estado] FROM [Lojas] WHERE [Código Loja] = 1").Rows(0)
+        Ambiente.Consulta("UPDATE [Lojas] SET [CNPJ] = '11222333000181', [IBGE Estado] = 35 WHERE [Código Loja] = 1")
         Dim retornos = "C:/Ms/Sellerionet/NFCe/Backup/RET"
         If Directory.Exists(retornos) Then Directory.Delete(retornos, True)
         Dim mensagens As List(Of String)
-        Using New FiscalManager.FiscalManager("C:/NFCE/NEW", "http://localhost:9010/", New Sefaz.NotasSefaz("Sefaz"))
-            mensagens = Tela.Abre(Of FRM_Inutilizacao_Notas_NFCe)(Sub() FuncoesDados.TelaInutilizarNotasNFCe(),
-                Sub(t)
-                    CType(Membro(t, "txtNumeroInicial"), Control).Text = "7"
-                    CType(Membro(t, "txtNumeroFinal"), Control).Text = "9"
-                    CType(Membro(t, "txtMotivoInutilizacao"), Control).Text = "SALTO NA NUMERACAO"
-                    t.GetType().GetMethod("txtMotivoInutilizacao_KeyDown", Flags).Invoke(t, {Nothing, New KeyEventArgs(Keys.Enter)})
-                End Sub)
-        End Using
+        Try
+            Using New FiscalManager.FiscalManager("C:/NFCE/NEW", "http://localhost:9010/", New Sefaz.NotasSefaz("Sefaz"))
+                mensagens = Tela.Abre(Of FRM_Inutilizacao_Notas_NFCe)(Sub() FuncoesDados.TelaInutilizarNotasNFCe(),
+                    Sub(t)
+                        CType(Membro(t, "txtNumeroInicial"), Control).Text = "7"
+                        CType(Membro(t, "txtNumeroFinal"), Control).Text = "9"
+                        CType(Membro(t, "txtMotivoInutilizacao"), Control).Text = "SALTO NA NUMERACAO"
+                        t.GetType().GetMethod("txtMotivoInutilizacao_KeyDown", Flags).Invoke(t, {Nothing, New KeyEventArgs(Keys.Enter)})
+                    End Sub)
+            End Using
+        Finally
+            Ambiente.Consulta("UPDATE [Lojas] SET [CNPJ] = " & Valor(lojaAntes(0)) & ", [IBGE Estado] = " & Valor(lojaAntes(1)) & " WHERE [Código Loja] = 1")
+        End Try
         Assert.True(mensagens.Contains("Notas inutilizadas com sucesso."), String.Join(" / ", mensagens))
         Dim ret = File.ReadAllText(Directory.GetFiles(retornos).Single())
         Assert.Contains("102", ret)
@@ -104,6 +115,33 @@ Public Class FiscalTests
             justificativa.Dispose()
             Ambiente.Consulta("DELETE FROM [ECF Log Local] WHERE [nf-e] = 1 AND [coo] = 93043")
         End Try
+    End Sub
+
+    ' J-054-103: the SINTEGRA file of February 2013 (report 35's screen) for the store: its
+    ' heading records (10, 11) and its closing one (90) with the store's CNPJ
+    <Fact>
+    Public Sub SintegraDoMes()
+        ' the licence holder's data, as a passed licence check leaves it
+        Config.ConfigCNPJ = "11222333000181"
+        Config.ConfigIE = "110042490114"
+        Config.ConfigProprietarioLicenca = "LOJA 1 LTDA"
+        Config.ConfigCidade = "SAO PAULO"
+        Config.ConfigEndereco = "RUA DA LOJA"
+        Config.ConfigNumero = "100"
+        Config.ConfigCEP = "01002000"
+        Dim texto As String = ""
+        Dim mensagens = Tela.Abre(Of FRM_Sintegra)(Sub() FuncoesDados.TelaGeradorSintegra(False, False),
+            Sub(t)
+                CType(Membro(t, "txtAno"), NumericUpDown).Value = 2013
+                CType(Membro(t, "txtMes"), NumericUpDown).Value = 2
+                Clica(t, "btnMenuGeraTxtSintegra")
+                texto = If(CType(Membro(t, "rTxtSintegra"), Control).Text, "")
+            End Sub)
+        Dim cnpj = "11222333000181"
+        Dim linhas = texto.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.True(linhas.Length > 0 AndAlso linhas(0).StartsWith("10" & cnpj), String.Join(" / ", mensagens) & " | " & texto)
+        Assert.Contains(linhas, Function(l) l.StartsWith("11"))
+        Assert.Contains(linhas, Function(l) l.StartsWith("90" & cnpj))
     End Sub
 
     ' J-054-104: the SPED Fiscal file of February 2013 (report 85's screen, profile A as it
