@@ -12988,7 +12988,22 @@ CREATE PROCEDURE [NFE_ObterItensCompletosCuponsParaReferenciar]
 @NumeroCupom int = NULL,
 @DataMovimento datetime = NULL
 AS
-SELECT * FROM [NFe] WHERE [COO] = @NumeroCupom AND CONVERT(date, [Data Movimento ECF]) = CONVERT(date, @DataMovimento)
+-- the items of the coupon (COO and day) the NF-e references, from the till's log or, once the register
+-- closed, the main one, with the store's product (taxes, CFOP) they are issued under again
+SELECT e.[Código Produto], e.[Nome Produto] AS [NOME PRODUTO], e.[Grupo] AS [GRUPO], e.[Subgrupo] AS [SUBGRUPO], e.[Unidade] AS [UNIDADE], e.[Preço Compra] AS [PREÇO COMPRA],
+e.[CFOP_Venda] AS [CFOP_venda], c.[Nome CFOP], c.[FinalidadeNFe], e.[PER_REDUCAO_BC_ICMS], e.[Imposto], e.[Tributo], e.[COD_NCM], e.[TIPO_ITEM],
+e.[BC_ICMSST_Entrada] AS [BC_ICMSST_ENTRADA], e.[Valor_ICMSST_Entrada] AS [VALOR_ICMSST_ENTRADA], e.[Cod_Fornecedor_ST] AS [COD_FORNECEDOR_ST], e.[NF_Fornec_ST] AS [NF_FORNEC_ST], e.[Serie_NF_ST] AS [SERIE_NF_ST],
+e.[ValorTributosFederais], e.[ValorTributosEstaduais], e.[ValorTributosMunicipais], e.[PercentualTributosFederais], e.[PercentualTributosEstaduais], e.[PercentualTributosMunicipais], e.[Fonte], e.[Chave],
+CAST(ISNULL(e.[Permitir Venda Fracionada], 0) AS bit) AS [permitir venda fracionada], CAST(ISNULL(e.[Não exibir no cardápio], 0) AS bit) AS [Não Exibir no Cardápio],
+e.[CSOSN], e.[CST_CSOSN_Venda] AS [CST_CSOSN], e.[CST_PIS], e.[PIS_Tipo_Calculo] AS [PIS_TIPO_CALCULO], e.[PIS_valor] AS [PIS_VALOR], e.[PIS], e.[CST_COFINS], e.[COFINS_TIPO_CALCULO], e.[COFINS_VALOR], e.[COFINS],
+i.[Quantidade], i.[ValorUnitario], i.[ValorLiquido], i.[Acrescimo], i.[Desconto], CAST(0 AS decimal(18,4)) AS [AcrescimoRateio], CAST(0 AS decimal(18,4)) AS [DescontoRateio], i.[Frete], i.[Seguro], CAST(0 AS bit) AS [CupomDividido]
+FROM (SELECT [Nº Loja], [Código Item], [Quantidade], [Valor Unitario] AS [ValorUnitario], [Valor Liquido] AS [ValorLiquido], ISNULL([ACRESCIMO], 0) AS [Acrescimo], ISNULL([DESCONTO], 0) AS [Desconto], ISNULL([Frete], 0) AS [Frete], ISNULL([Seguro], 0) AS [Seguro]
+      FROM [ECF Item Log Local] WHERE [COO] = @NumeroCupom AND CONVERT(date, [Data Movimento]) = CONVERT(date, @DataMovimento) AND ISNULL([Cancelado], 'N') <> 'S'
+      UNION ALL
+      SELECT [Nº Loja], [Código Item], [Quantidade], [Valor Unitario], [Valor Liquido], ISNULL([ACRESCIMO], 0), ISNULL([DESCONTO], 0), 0, 0
+      FROM [ECF Item Log] WHERE [COO] = @NumeroCupom AND CONVERT(date, [Data Movimento]) = CONVERT(date, @DataMovimento) AND ISNULL([Cancelado], 'N') <> 'S') i
+INNER JOIN [Estoque] e ON e.[Código Produto] = i.[Código Item] AND e.[Loja] = i.[Nº Loja]
+LEFT JOIN [CFOP] c ON c.[Código CFOP] = e.[CFOP_Venda]
 GO
 CREATE PROCEDURE [NFE_ObterItensCuponsParaReferenciar]
 @NumeroCupom int = NULL,

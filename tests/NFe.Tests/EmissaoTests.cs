@@ -5,6 +5,7 @@ using System.IO;
 using System.Linq;
 using System.Windows.Forms;
 using EmissorEletronico.Common;
+using EmissorEletronico.Enum;
 using Xunit;
 
 namespace NFe.Tests
@@ -120,6 +121,57 @@ namespace NFe.Tests
                 }
             }
         }
+
+        // J-065-6: coupon 93050 of 5 March 2024 (the till's log holds its item of the seeded product)
+        // is referenced from the referenced-documents tab: the coupon's item comes to the note's
+        // products with the product's data and the coupon's quantity and value.
+        [Fact]
+        public void ReferenciarCupomFiscal()
+        {
+            Ambiente.Consulta("DELETE FROM [ECF Item Log Local] WHERE [COO] = 93050; INSERT INTO [ECF Item Log Local] ([Nº Serie ECF], [Nº ECF], [Nº Loja], [COO], [Numero Item], [Código Item], [Nome Item], [Quantidade], [Valor Unitario], [Valor Liquido], [Data Movimento], [Cancelado]) " +
+                $"VALUES ('93050', 1, 1, 93050, 1, {Produto}, 'SUCO DE UVA 1L', 3, 12.5, 37.5, '2024-03-05', 'N')");
+            NFe.Util.SessionMisterChef.CodigoLojaSelecionada = 1;
+            NFe.Util.SessionMisterChef.CarregarEmitentePadrao();
+            // the note's type, as chosen on the screen before its documents
+            NFe.Util.SessionMisterChef.CarregarConfiguracaoTipoNota(TipoNota);
+            var itens = new List<ItemNotaFiscalEletronicaDTO>();
+            var documentos = new NFe.UserControls.ucDocsReferenciados();
+            documentos.AoReceberListaItensCupomReferenciado += lista => itens.AddRange(lista);
+            var host = new Form { AutoValidate = AutoValidate.Disable };
+            host.Controls.Add(documentos);
+            try
+            {
+                var mensagens = Ambiente.Mostrar(host, () =>
+                {
+                    documentos.GetType().GetMethod("incluirCupom", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(documentos, null);
+                    // the tab's grid refuses the validation a plain close asks for: the host ends as a dialog
+                    host.DialogResult = DialogResult.OK;
+                },
+                cupom =>
+                {
+                    Campo<Controles.TextoNumerico>(cupom, "txtNumeroSerieECF").Text = "93050";
+                    Campo<Controles.TextoNumerico>(cupom, "txtNumeroCOO").Text = "93050";
+                    Campo<DevExpress.XtraEditors.DateEdit>(cupom, "dteDataEmissao").DateTime = new DateTime(2024, 3, 5);
+                    Campo<DevExpress.XtraEditors.TextEdit>(cupom, "txtNumeroECF").Text = "1";
+                    Campo<Controles.TextoNumerico>(cupom, "txtCaixaECF").Text = "1";
+                    Campo<ComboBox>(cupom, "cboEmissao").SelectedValue = TipoEmissaoEnum.EmissaoPropria;
+                    Campo<DevExpress.XtraBars.BarButtonItem>(cupom, "btnMenuGravar").PerformClick();
+                });
+                Assert.True(itens.Count == 1, string.Join("; ", mensagens));
+                var item = itens[0];
+                Assert.Equal(Produto.ToString(), item.Produto.Codigo);
+                Assert.Equal("SUCO DE UVA 1L", item.Produto.Descricao);
+                Assert.Equal(3m, item.Quantidade);
+                Assert.Equal(37.5m, item.ValorLiquido);
+            }
+            finally
+            {
+                Ambiente.Consulta("DELETE FROM [ECF Item Log Local] WHERE [COO] = 93050");
+            }
+        }
+
+        // a field of the screen, public or not
+        static T Campo<T>(object dono, string nome) => (T)dono.GetType().GetField(nome, System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Public).GetValue(dono);
 
         void Emitir()
         {

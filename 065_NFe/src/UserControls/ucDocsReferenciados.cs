@@ -70,6 +70,8 @@ namespace NFe.UserControls
                 foreach (CupomReferenciadoDTO cupom in frm.ListaCupom)
                 {
                     m_documentos.Add(cupom);
+                    // the item lists read the coupon by NumeroCupom; the screen fills its COO
+                    cupom.NumeroCupom = (int)cupom.NumeroCOO;
                     if (AoReceberListaItensCupomReferenciado != null)
                         AoReceberListaItensCupomReferenciado(service.ObtemItensCompletoCupomReferenciado(cupom));
                 }
