@@ -436,10 +436,13 @@ CREATE TABLE [Caixa] (
 [Telefone] varchar(20) NULL,
 [Nome Cheque] varchar(100) NULL,
 [RG] varchar(20) NULL,
-[GuidNfe] varchar(50) NULL
+[GuidNfe] varchar(50) NULL,
+[Código Cliente] int NULL,
+[Loja Cliente] varchar(100) NULL
 )
 GO
 CREATE TABLE [Caixa Local] (
+[Último Apagado] bit NULL DEFAULT 0,
 [Nº Cupom] int NULL,
 [tipo pagamento] varchar(100) NULL,
 [Loja] int NULL,
@@ -592,19 +595,39 @@ CREATE TABLE [Cartoes Gerados] (
 [Data Atualização] datetime NULL,
 [Operador] varchar(100) NULL,
 [Terminal] int NULL,
-[Maior18] bit NULL DEFAULT 0
+[Maior18] bit NULL DEFAULT 0,
+[Evento] varchar(100) NULL,
+[Promotor] varchar(100) NULL
 )
 GO
 CREATE TABLE [Cartões Ocorrencias] (
 [Data Caixa] datetime NULL,
-[Loja] int NULL
+[Loja] int NULL,
+[Nº Caixa] int NULL,
+[Operação] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Cartão] decimal(18,4) NULL,
+[Limite] decimal(18,4) NULL,
+[Novo Limite] decimal(18,4) NULL,
+[Consumação] decimal(18,4) NULL,
+[Nova Consumação] decimal(18,4) NULL,
+[Data/Hora] datetime NULL
 )
 GO
 CREATE TABLE [Cartões Ocorrencias Local] (
 [Nº Fechamento] int NULL,
 [Nº Caixa] int NULL,
 [Gravar em moviment] bit NULL DEFAULT 0,
-[Data Caixa] datetime NULL
+[Data Caixa] datetime NULL,
+[Loja] int NULL,
+[Operação] varchar(100) NULL,
+[Operador] varchar(100) NULL,
+[Cartão] decimal(18,4) NULL,
+[Limite] decimal(18,4) NULL,
+[Novo Limite] decimal(18,4) NULL,
+[Consumação] decimal(18,4) NULL,
+[Nova Consumação] decimal(18,4) NULL,
+[Data/Hora] datetime NULL
 )
 GO
 CREATE TABLE [Cartões Pagos] (
@@ -705,7 +728,7 @@ CREATE TABLE [Clientes] (
 [Caixa] int NULL,
 [C] varchar(100) NULL,
 [Conta Corrente Assinada] varchar(100) NULL,
-[Mala Direta] varchar(100) NULL,
+[Mala Direta] bit NULL DEFAULT 0,
 [Última Visita] datetime NULL,
 [Visitas] varchar(100) NULL,
 [Pontos Acumulados] varchar(100) NULL,
@@ -2198,6 +2221,8 @@ CREATE TABLE [Contas Canceladas Local] (
 )
 GO
 CREATE TABLE [Contas Fechadas] (
+[Serie Nota Fiscal] varchar(100) NULL,
+[Subserie Nota Fiscal] varchar(100) NULL,
 [Nº Cupom] int NULL,
 [ValorDescontoCombo] decimal(18,4) NULL,
 [Mesa] int NULL,
@@ -2338,7 +2363,19 @@ CREATE TABLE [ControleRemessaDebitoAutomatico] (
 [DigitoConvenio] varchar(100) NULL,
 [RemessaGerada] decimal(18,4) NULL,
 [DataGeracao] datetime NULL,
-[Operador] varchar(100) NULL
+[Operador] varchar(100) NULL,
+[ID] int IDENTITY(1,1) NOT NULL,
+[CodigoLoja] int NULL,
+[TipoTaxa] int NULL,
+[ValorBruto] decimal(18,4) NULL,
+[ValorTaxa] decimal(18,4) NULL,
+[DataInicial] datetime NULL,
+[DataFinal] datetime NULL,
+[DataVencimento] datetime NULL,
+[Agencia] varchar(20) NULL,
+[ContaCorrente] varchar(20) NULL,
+[IdBackupArquivoRemessa] int NULL,
+[CodigoContaFinanceira] int NULL
 )
 GO
 CREATE TABLE [Corporation Status] (
@@ -2570,8 +2607,9 @@ CREATE TABLE [Divide Cupom CPF CNPJ] (
 )
 GO
 CREATE TABLE [ECF Aliquotas] (
+[INDICE] int NULL,
 [VALOR] decimal(18,4) NULL,
-[TIPO] int NULL
+[TIPO] varchar(1) NULL
 )
 GO
 CREATE TABLE [ECF Item Log] (
@@ -2602,14 +2640,8 @@ CREATE TABLE [ECF Item Log] (
 [COFINS_TIPO_CALCULO] decimal(18,4) NULL,
 [Nº ECF] int NULL,
 [Nº Caixa] int NULL,
-[INICIANDO] varchar(100) NULL,
-[TRANSAÇÃO] varchar(100) NULL,
-[INCLUINDO] varchar(100) NULL,
-[O] varchar(100) NULL,
 [VALOR] decimal(18,4) NULL,
-[DO] varchar(100) NULL,
 [ACRESCIMO] decimal(18,4) NULL,
-[ITEM] int NULL,
 [DESCONTO] decimal(18,4) NULL,
 [CST] varchar(100) NULL,
 [Nome Item] varchar(100) NULL,
@@ -2646,21 +2678,9 @@ CREATE TABLE [ECF Item Log Local] (
 [CCF] int NULL,
 [Nº ECF] int NULL,
 [Nº Caixa] int NULL,
-[INICIANDO] varchar(100) NULL,
-[TRANSAÇÃO] varchar(100) NULL,
-[INCLUINDO] varchar(100) NULL,
-[O] varchar(100) NULL,
 [VALOR] decimal(18,4) NULL,
-[DO] varchar(100) NULL,
 [ACRESCIMO] decimal(18,4) NULL,
-[ITEM] int NULL,
 [DESCONTO] decimal(18,4) NULL,
-[DESFAZENDO] varchar(100) NULL,
-[QUE] varchar(100) NULL,
-[FOI] varchar(100) NULL,
-[REALIZADO] varchar(100) NULL,
-[ANTERIORMENTE] varchar(100) NULL,
-[CURSOR_OBJECTS] varchar(100) NULL,
 [CST] varchar(100) NULL,
 [Nome Item] varchar(100) NULL,
 [Unidade] varchar(100) NULL,
@@ -2724,21 +2744,6 @@ CREATE TABLE [ECF Log] (
 [Nº ECF] int NULL,
 [Suprimento] bit NULL DEFAULT 0,
 [Acrescimo Subtotal] decimal(18,4) NULL,
-[ALTERANDO] varchar(100) NULL,
-[O] varchar(100) NULL,
-[Nº] varchar(100) NULL,
-[SERIE] varchar(50) NULL,
-[DO] varchar(100) NULL,
-[ECF] varchar(100) NULL,
-[ITEM] int NULL,
-[PARA] varchar(100) NULL,
-[NÃO] varchar(100) NULL,
-[CONSTAR] varchar(100) NULL,
-[NO] varchar(100) NULL,
-[SPED] varchar(100) NULL,
-[ESTE] varchar(100) NULL,
-[INICIANDO] varchar(100) NULL,
-[TRANSAÇÃO] varchar(100) NULL,
 [SUBTOTAL DOCUMENTO] decimal(18,4) NULL,
 [DESCONTO SUBTOTAL] decimal(18,4) NULL,
 [CPF/CNPJ] varchar(20) NULL,
@@ -2821,21 +2826,6 @@ CREATE TABLE [ECF Log Local] (
 [Nº ECF] int NULL,
 [Suprimento] bit NULL DEFAULT 0,
 [Acrescimo Subtotal] decimal(18,4) NULL,
-[ALTERANDO] varchar(100) NULL,
-[O] varchar(100) NULL,
-[Nº] varchar(100) NULL,
-[SERIE] varchar(50) NULL,
-[DO] varchar(100) NULL,
-[ECF] varchar(100) NULL,
-[ITEM] int NULL,
-[PARA] varchar(100) NULL,
-[NÃO] varchar(100) NULL,
-[CONSTAR] varchar(100) NULL,
-[NO] varchar(100) NULL,
-[SPED] varchar(100) NULL,
-[ESTE] varchar(100) NULL,
-[INICIANDO] varchar(100) NULL,
-[TRANSAÇÃO] varchar(100) NULL,
 [SUBTOTAL DOCUMENTO] decimal(18,4) NULL,
 [DESCONTO SUBTOTAL] decimal(18,4) NULL,
 [Data/Hora Emissao] datetime NULL,
@@ -3536,6 +3526,8 @@ CREATE TABLE [Funcionários] (
 [Loja] int NULL,
 [Nome Funcionário] varchar(100) NULL,
 [Tablita Atual] decimal(18,4) NULL,
+[Tablita Início] decimal(18,4) NULL,
+[Tablita Fim] decimal(18,4) NULL,
 [Senha] varchar(100) NULL,
 [Comissão] varchar(100) NULL,
 [Repique] varchar(100) NULL,
@@ -3592,6 +3584,8 @@ CREATE TABLE [Funcionarios Cadastro Telas] (
 )
 GO
 CREATE TABLE [G-ECF Ativo] (
+[Data Movimento] datetime NULL,
+[Nome PC] varchar(100) NULL,
 [Loja] int NULL
 )
 GO
@@ -3617,7 +3611,7 @@ CREATE TABLE [G-ECF Comandos] (
 )
 GO
 CREATE TABLE [G-ECF Configurações] (
-[Porta ECF] int NULL DEFAULT 0,
+[Porta ECF] varchar(100) NULL DEFAULT 0,
 [Série Ecf] varchar(100) NULL,
 [CNPJ_ECF] varchar(20) NULL,
 [Modelo ECF] varchar(100) NULL,
@@ -4088,7 +4082,6 @@ CREATE TABLE [Lojas] (
 [Periodo] varchar(100) NULL,
 [DataVencimento] datetime NULL,
 [ControleRemessaDebitoAutomatico] decimal(18,4) NULL,
-[RemessaGerada] varchar(100) NULL,
 [UF] varchar(2) NULL,
 [loja_usuario] varchar(100) NULL,
 [Total Taxas] decimal(18,4) NULL,
@@ -4139,10 +4132,10 @@ CREATE TABLE [Mapa Resumo] (
 [Venda Bruta] varchar(100) NULL,
 [Data/Hora Instalacao SB] datetime NULL,
 [MF Adicional] varchar(100) NULL,
-[Tipo ECF] int NULL,
+[Tipo ECF] varchar(100) NULL,
 [Marca ECF] varchar(100) NULL,
 [Modelo ECF] varchar(100) NULL,
-[Versao do SB] int NULL,
+[Versao do SB] varchar(100) NULL,
 [Nº Ordem Usuario] int NULL,
 [Data/Hora Emissao Z] datetime NULL,
 [Totalizador Geral] decimal(18,4) NULL,
@@ -4241,10 +4234,10 @@ CREATE TABLE [Mapa Resumo Local] (
 [Venda Bruta] varchar(100) NULL,
 [Data/Hora Instalacao SB] datetime NULL,
 [MF Adicional] varchar(100) NULL,
-[Tipo ECF] int NULL,
+[Tipo ECF] varchar(100) NULL,
 [Marca ECF] varchar(100) NULL,
 [Modelo ECF] varchar(100) NULL,
-[Versao do SB] int NULL,
+[Versao do SB] varchar(100) NULL,
 [Nº Ordem Usuario] int NULL,
 [Data/Hora Emissao Z] datetime NULL,
 [Totalizador Geral] decimal(18,4) NULL,
@@ -4473,6 +4466,9 @@ CREATE TABLE [Motivos Pontos Franquia] (
 )
 GO
 CREATE TABLE [Movimentação] (
+[NFCe] bit NULL DEFAULT 0,
+[SAT] bit NULL DEFAULT 0,
+[chaveCFe] varchar(255) NULL,
 [MESA] int NULL,
 [Nome Cliente] varchar(100) NULL,
 [Nº Cupom Entrega] int NULL,
@@ -5118,6 +5114,7 @@ CREATE TABLE [pedido] (
 [DT_CRIACAO] datetime NULL,
 [DT_ENTREGA] datetime NULL,
 [DT_RETORNO_PREVISTO] datetime NULL,
+[DT_RETORNO] datetime NULL,
 [DescontoSocioTorcedor] decimal(18,4) NULL,
 [ENT_BAIRRO] varchar(100) NULL,
 [ENT_CEP] varchar(10) NULL,
@@ -5185,7 +5182,6 @@ CREATE TABLE [pedido] (
 [MesaOriginal] varchar(100) NULL,
 [Contador] int IDENTITY(1,1) NOT NULL,
 [Numero Sequencia] int NULL,
-[DT_RETORNO] datetime NULL,
 CONSTRAINT [PK_pedido] PRIMARY KEY ([Contador])
 )
 GO
@@ -5443,7 +5439,9 @@ CREATE TABLE [Pedidos Compras] (
 [Nome Loja] varchar(100) NULL,
 [Qtde] decimal(18,4) NULL,
 [Dividido por] varchar(100) NULL,
-[Preço] decimal(18,4) NULL
+[Preço] decimal(18,4) NULL,
+[Código Fornecedor] int NULL,
+[Valor IPI] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Pedidos Compras Entregues] (
@@ -5826,7 +5824,9 @@ CREATE TABLE [Produto] (
 [ValorLiquido] decimal(18,4) NULL,
 [Acrescimo] decimal(18,4) NULL,
 [OfertaFidelidadeWeb] bit NULL,
-[SAT] bit NULL
+[SAT] bit NULL,
+[AcrescimoFracionado] decimal(18,4) NULL,
+[IdFracao] int NULL
 )
 GO
 CREATE TABLE [Produto Cortesia Cliente] (
@@ -6882,13 +6882,18 @@ CREATE PROCEDURE [Adicional_Insert]
 @Operador varchar(255) = NULL,
 @Atualiza_Data datetime = NULL
 AS
-INSERT INTO [Adicional] ([Código Produto], [Codigo Especial], [Loja], [Operador], [Atualiza Data]) VALUES (@Código_Produto, @Codigo_Especial, @Loja, @Operador, @Atualiza_Data)
+-- an add-on of a product, in the table the add-ons' screen deletes from
+INSERT INTO [Adicionais] ([Código Produto], [Código Adicional], [Loja], [Operador], [Data Atualização]) VALUES (@Código_Produto, @Codigo_Especial, @Loja, @Operador, @Atualiza_Data)
 GO
 CREATE PROCEDURE [Adicional_Select]
 @Codigo_Composto int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Adicional] WHERE (@Codigo_Composto IS NULL OR [Codigo Composto] = @Codigo_Composto) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the product's add-ons with the menu data the screen's list shows
+SELECT A.[Código Adicional], E.[Nome Produto], E.[Grupo], E.[Subgrupo], E.[Preço Venda], E.[Unidade], E.[Não Exibir no Cardápio]
+FROM [Adicionais] A LEFT JOIN [Estoque] E ON E.[Código Produto] = A.[Código Adicional] AND E.[Loja] = A.[Loja]
+WHERE A.[Código Produto] = @Codigo_Composto AND A.[Loja] = @Loja
+ORDER BY E.[Nome Produto]
 GO
 CREATE PROCEDURE [Area_Loja_Carrega_Grade]
 AS
@@ -8091,7 +8096,14 @@ CREATE PROCEDURE [Composicao_Select]
 @Código_Composto int = NULL,
 @LOJA int = NULL
 AS
-SELECT * FROM [Composições] WHERE (@Código_Composto IS NULL OR [Código Composto] = @Código_Composto) AND (@LOJA IS NULL OR [LOJA] = @LOJA)
+-- the components of a composed product as its screens list and copy them: the component's code
+-- as [Código Produto], with its menu data, its purchase price and the cost of the quantity used
+SELECT C.[Código Composto], C.[Código Composição] AS [Código Produto], E.[Nome Produto], E.[Grupo], E.[Subgrupo], E.[Unidade],
+  E.[Preço Compra] AS [Preço], C.[Quantidade] * E.[Preço Compra] / ISNULL(NULLIF(E.[Dividido por], 0), 1) AS [Custo],
+  C.[Quantidade], ISNULL(C.[Exibir Venda], 0) AS [Exibir Venda], C.[LOJA]
+FROM [Composições] C LEFT JOIN [Estoque] E ON E.[Código Produto] = C.[Código Composição] AND E.[Loja] = C.[LOJA]
+WHERE C.[Código Composto] = @Código_Composto AND C.[LOJA] = @LOJA
+ORDER BY E.[Nome Produto]
 GO
 CREATE PROCEDURE [Composicoes_Almoxarifado_Limpa]
 AS
@@ -9176,7 +9188,8 @@ CREATE PROCEDURE [Contas_Financeiras_Carrega]
 @Loja int = NULL,
 @Filtro varchar(255) = ''
 AS
-SELECT [Código Conta] AS [CodigoConta], [Nome Conta] AS [NomeConta], [Conta Corrente] AS [ContaCorrente], [DigitoVerificadorContaCorrente] AS [DigitoContaCorrente], [CodigoConvenio] AS [Convenio], [DigitoConvenio], [Codigobanco] AS [CodigoBacen]
+SELECT [Código Conta] AS [CodigoConta], [Nome Conta] AS [NomeConta], [Conta Corrente] AS [ContaCorrente], [DigitoVerificadorContaCorrente] AS [DigitoContaCorrente], [CodigoConvenio] AS [Convenio], [DigitoConvenio], [Codigobanco] AS [CodigoBacen],
+ISNULL([Conta Corrente], '') + '-' + ISNULL([DigitoVerificadorContaCorrente], '') AS [ContaCorrenteDigito], ISNULL([CodigoConvenio], '') + '-' + ISNULL([DigitoConvenio], '') AS [ConvenioDigito]
 FROM [Contas Financeiras] WHERE [Loja] = @Loja AND (ISNULL(@Filtro, '') = '' OR [Nome Conta] LIKE '%' + @Filtro + '%') ORDER BY [Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Financeiras_Carrega_Grade]
@@ -9417,7 +9430,12 @@ GO
 CREATE PROCEDURE [Contas_Pagar_Pagamento_Seleciona_Contas_Bancarias]
 @Loja int = NULL
 AS
-SELECT * FROM [Contas a Pagar] WHERE (@Loja IS NULL OR [Loja] = @Loja)
+-- the store's financial accounts a bill is paid from, with their cash-book balance (0: every store's, as the reports pass)
+SELECT CF.[Código Conta] AS [Código], CF.[Nome Conta] AS [Conta],
+(SELECT ISNULL(SUM(ISNULL(L.[Entrada], 0) - ISNULL(L.[Saida], 0)), 0) FROM [Livro Caixa] L WHERE L.[Código Conta] = CF.[Código Conta] AND L.[Loja] = CF.[Loja] AND ISNULL(L.[Deletado], 0) = 0) AS [Saldo]
+FROM [Contas Financeiras] CF
+WHERE ISNULL(@Loja, 0) = 0 OR CF.[Loja] = @Loja
+ORDER BY CF.[Nome Conta]
 GO
 CREATE PROCEDURE [Contas_Pagar_Seleciona_Registro]
 @NumeroControle int = NULL,
@@ -9996,8 +10014,10 @@ AS
 DELETE FROM [ECFs em Uso] WHERE [Nome Caixa] = @Nome_Caixa
 GO
 CREATE PROCEDURE [ECFs_em_Uso_Select]
+@Nome_Caixa varchar(255) = NULL
 AS
-SELECT * FROM [ECFs em Uso]
+-- the day this PC's ECF is in use for
+SELECT * FROM [ECFs em Uso] WHERE [Nome Caixa] = @Nome_Caixa
 GO
 CREATE PROCEDURE [ECFs_Insert]
 @Numero_ECF int = NULL,
@@ -11433,8 +11453,11 @@ INSERT INTO [G-ECF Pagamentos] ([Nsu], [Dinheiro], [Cheque], [Cartao], [Ticket],
 VALUES (@Nsu, @vlrDinheiro, @vlrCheque, @vlrCartao, @vlrTicket, @vlrContraVale, @vlrAssinada, @vlrCortesia, @vlrAcrescimoDesconto, @Acrescimo, @CPF, @Tela, @Mesa, @TextoPromocional, @Cliente, @Endereco, @vlrContraValeRetorno, @TextoGerencial, CAST(NULLIF(@NumeroInicio, '') AS int), CAST(NULLIF(@NumeroFim, '') AS int), @PorSerial, @vlrConsumacao, @vlrTaxaEntrega, @ValorTotalConta, @Cidade, @nomeSetorVenda, @TaxaServico, @GuidVenda, @AcrescimoFracionado, @UsarPontosFidelidade, @ValorSubTotalConta)
 GO
 CREATE PROCEDURE [Gera_Cartoes_Encerra_Pedido]
+@Terminal int = NULL
 AS
-SELECT * FROM [pedido]
+-- the order of the entrance tickets the terminal sold on the cards it generated is ended (as MovimentaçãoEncerraPedido ends a table's)
+UPDATE [Movimentação] SET [Encerrado] = 1
+WHERE [Terminal] = @Terminal AND ISNULL([Encerrado], 0) = 0 AND [MESA] IN (SELECT [Cartão] FROM [Cartoes Gerados])
 GO
 CREATE PROCEDURE [getCombos]
 @NumeroLoja int = NULL
@@ -12327,10 +12350,10 @@ CREATE PROCEDURE [Mapa_Resumo_Insert]
 @Data_Movimento datetime = NULL,
 @Nº_Serie_ECF varchar(100) = NULL,
 @MF_Adicional varchar(100) = NULL,
-@Tipo_ECF int = NULL,
+@Tipo_ECF varchar(100) = NULL,
 @Marca_ECF varchar(100) = NULL,
 @Modelo_ECF varchar(100) = NULL,
-@Versao_do_SB int = NULL,
+@Versao_do_SB varchar(100) = NULL,
 @Data_Hora_Instalacao_SB datetime = NULL,
 @Nº_ECF int = NULL,
 @Nº_Ordem_Usuario int = NULL,
@@ -12420,10 +12443,17 @@ CREATE PROCEDURE [Mapa_Resumo_Insert]
 @SAT bit = NULL
 AS
 -- unused: @Gravado_Operador (the local map of the Z has no column for who recorded it; [Manual] marks hand-entered ones)
--- unused: @Destino_Servidor (the server is the connection the caller opens)
 -- unused: @NFCe @SAT (the terminal's mode, kept in its settings, not in the map of the Z)
 INSERT INTO [Mapa Resumo Local] ([Data Movimento], [Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB], [Data/Hora Instalacao SB], [Nº ECF], [Nº Ordem Usuario], [CRZ], [COO], [CRO], [Data/Hora Emissao Z], [Venda Bruta], [Totalizador Geral], [Z Automatica], [TP 01], [TP 02], [TP 03], [TP 04], [TP 05], [TP 06], [TP 07], [TP 08], [TP 09], [TP 10], [TP 11], [TP 12], [TP 13], [TP 14], [TP 15], [TP 16], [Tipo TP 01], [Tipo TP 02], [Tipo TP 03], [Tipo TP 04], [Tipo TP 05], [Tipo TP 06], [Tipo TP 07], [Tipo TP 08], [Tipo TP 09], [Tipo TP 10], [Tipo TP 11], [Tipo TP 12], [Tipo TP 13], [Tipo TP 14], [Tipo TP 15], [Tipo TP 16], [Base Calculo TP 01], [Base Calculo TP 02], [Base Calculo TP 03], [Base Calculo TP 04], [Base Calculo TP 05], [Base Calculo TP 06], [Base Calculo TP 07], [Base Calculo TP 08], [Base Calculo TP 09], [Base Calculo TP 10], [Base Calculo TP 11], [Base Calculo TP 12], [Base Calculo TP 13], [Base Calculo TP 14], [Base Calculo TP 15], [Base Calculo TP 16], [Nº Caixa], [Nº Loja], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ISSQN], [Totalizador de Nao Incidencia de ISSQN], [Totalizador de Substituicao Tributaria de ISSQN], [Totalizador de Descontos em ICMS], [Totalizador de Descontos em ISSQN], [Totalizador de Acrescimos em ICMS], [Totalizador de Acrescimos em ISSQN], [Totalizador de Cancelamentos em ICMS], [Totalizador de Cancelamentos em ISSQN], [Totalizadores Parciais Nao Sujeitos ao ICMS], [Totalizador de Sangria], [Totalizador de Suprimento], [Totalizador de Cancelamentos de Nao Fiscais], [Totalizador de Descontos de Nao Fiscais], [Totalizador de Acrescimos de Nao Fiscais], [Incidencia Desconto ISSQN], [CNPJ], [IE], [Venda Líquida], [Gravar em Moviment], [Manual])
 VALUES (@Data_Movimento, @Nº_Serie_ECF, @MF_Adicional, @Tipo_ECF, @Marca_ECF, @Modelo_ECF, @Versao_do_SB, @Data_Hora_Instalacao_SB, @Nº_ECF, @Nº_Ordem_Usuario, @CRZ, @COO, @CRO, @Data_Hora_Emissao_Z, @Venda_Bruta, @Totalizador_Geral, @Z_Automatica, @TP_01, @TP_02, @TP_03, @TP_04, @TP_05, @TP_06, @TP_07, @TP_08, @TP_09, @TP_10, @TP_11, @TP_12, @TP_13, @TP_14, @TP_15, @TP_16, @Tipo_TP_01, @Tipo_TP_02, @Tipo_TP_03, @Tipo_TP_04, @Tipo_TP_05, @Tipo_TP_06, @Tipo_TP_07, @Tipo_TP_08, @Tipo_TP_09, @Tipo_TP_10, @Tipo_TP_11, @Tipo_TP_12, @Tipo_TP_13, @Tipo_TP_14, @Tipo_TP_15, @Tipo_TP_16, @Base_Calculo_TP_01, @Base_Calculo_TP_02, @Base_Calculo_TP_03, @Base_Calculo_TP_04, @Base_Calculo_TP_05, @Base_Calculo_TP_06, @Base_Calculo_TP_07, @Base_Calculo_TP_08, @Base_Calculo_TP_09, @Base_Calculo_TP_10, @Base_Calculo_TP_11, @Base_Calculo_TP_12, @Base_Calculo_TP_13, @Base_Calculo_TP_14, @Base_Calculo_TP_15, @Base_Calculo_TP_16, @Nº_Caixa, @Nº_Loja, @Totalizador_de_Insencao_de_ICMS, @Totalizador_de_Nao_Incidencia_de_ICMS, @Totalizador_de_Substituicao_Tributaria_de_ICMS, @Totalizador_de_Insencao_de_ISSQN, @Totalizador_de_Nao_Incidencia_de_ISSQN, @Totalizador_de_Substituicao_Tributaria_de_ISSQN, @Totalizador_de_Descontos_em_ICMS, @Totalizador_de_Descontos_em_ISSQN, @Totalizador_de_Acrescimos_em_ICMS, @Totalizador_de_Acrescimos_em_ISSQN, @Totalizador_de_Cancelamentos_em_ICMS, @Totalizador_de_Cancelamentos_em_ISSQN, @Totalizadores_Parciais_Nao_Sujeitos_ao_ICMS, @Totalizador_de_Sangria, @Totalizador_de_Suprimento, @Totalizador_de_Cancelamentos_de_Nao_Fiscais, @Totalizador_de_Descontos_de_Nao_Fiscais, @Totalizador_de_Acrescimos_de_Nao_Fiscais, @Incidencia_Desconto_ISSQN, @CNPJ, @IE, @Venda_Líquida, @Gravar_em_Moviment, 0)
+-- @Destino_Servidor 1 (a Z typed by hand in the back office): the map goes to the server's
+-- [Mapa Resumo] of the store at once, as a register's transfer of its local map does
+IF @Destino_Servidor = 1
+BEGIN
+    INSERT INTO [Mapa Resumo] ([Data Movimento], [Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB], [Data/Hora Instalacao SB], [Nº ECF], [Nº Ordem Usuario], [CRZ], [COO], [CRO], [Data/Hora Emissao Z], [Venda Bruta], [Totalizador Geral], [Z Automatica], [TP 01], [TP 02], [TP 03], [TP 04], [TP 05], [TP 06], [TP 07], [TP 08], [TP 09], [TP 10], [TP 11], [TP 12], [TP 13], [TP 14], [TP 15], [TP 16], [Tipo TP 01], [Tipo TP 02], [Tipo TP 03], [Tipo TP 04], [Tipo TP 05], [Tipo TP 06], [Tipo TP 07], [Tipo TP 08], [Tipo TP 09], [Tipo TP 10], [Tipo TP 11], [Tipo TP 12], [Tipo TP 13], [Tipo TP 14], [Tipo TP 15], [Tipo TP 16], [Base Calculo TP 01], [Base Calculo TP 02], [Base Calculo TP 03], [Base Calculo TP 04], [Base Calculo TP 05], [Base Calculo TP 06], [Base Calculo TP 07], [Base Calculo TP 08], [Base Calculo TP 09], [Base Calculo TP 10], [Base Calculo TP 11], [Base Calculo TP 12], [Base Calculo TP 13], [Base Calculo TP 14], [Base Calculo TP 15], [Base Calculo TP 16], [Nº Caixa], [Nº Loja], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ISSQN], [Totalizador de Nao Incidencia de ISSQN], [Totalizador de Substituicao Tributaria de ISSQN], [Totalizador de Descontos em ICMS], [Totalizador de Descontos em ISSQN], [Totalizador de Acrescimos em ICMS], [Totalizador de Acrescimos em ISSQN], [Totalizador de Cancelamentos em ICMS], [Totalizador de Cancelamentos em ISSQN], [Totalizadores Parciais Nao Sujeitos ao ICMS], [Totalizador de Sangria], [Totalizador de Suprimento], [Totalizador de Cancelamentos de Nao Fiscais], [Totalizador de Descontos de Nao Fiscais], [Totalizador de Acrescimos de Nao Fiscais], [Incidencia Desconto ISSQN], [CNPJ], [IE], [Venda Líquida], [Gravar em Moviment], [Manual], [Código Loja])
+    SELECT [Data Movimento], [Nº Serie ECF], [MF Adicional], [Tipo ECF], [Marca ECF], [Modelo ECF], [Versao do SB], [Data/Hora Instalacao SB], [Nº ECF], [Nº Ordem Usuario], [CRZ], [COO], [CRO], [Data/Hora Emissao Z], [Venda Bruta], [Totalizador Geral], [Z Automatica], [TP 01], [TP 02], [TP 03], [TP 04], [TP 05], [TP 06], [TP 07], [TP 08], [TP 09], [TP 10], [TP 11], [TP 12], [TP 13], [TP 14], [TP 15], [TP 16], [Tipo TP 01], [Tipo TP 02], [Tipo TP 03], [Tipo TP 04], [Tipo TP 05], [Tipo TP 06], [Tipo TP 07], [Tipo TP 08], [Tipo TP 09], [Tipo TP 10], [Tipo TP 11], [Tipo TP 12], [Tipo TP 13], [Tipo TP 14], [Tipo TP 15], [Tipo TP 16], [Base Calculo TP 01], [Base Calculo TP 02], [Base Calculo TP 03], [Base Calculo TP 04], [Base Calculo TP 05], [Base Calculo TP 06], [Base Calculo TP 07], [Base Calculo TP 08], [Base Calculo TP 09], [Base Calculo TP 10], [Base Calculo TP 11], [Base Calculo TP 12], [Base Calculo TP 13], [Base Calculo TP 14], [Base Calculo TP 15], [Base Calculo TP 16], [Nº Caixa], [Nº Loja], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ISSQN], [Totalizador de Nao Incidencia de ISSQN], [Totalizador de Substituicao Tributaria de ISSQN], [Totalizador de Descontos em ICMS], [Totalizador de Descontos em ISSQN], [Totalizador de Acrescimos em ICMS], [Totalizador de Acrescimos em ISSQN], [Totalizador de Cancelamentos em ICMS], [Totalizador de Cancelamentos em ISSQN], [Totalizadores Parciais Nao Sujeitos ao ICMS], [Totalizador de Sangria], [Totalizador de Suprimento], [Totalizador de Cancelamentos de Nao Fiscais], [Totalizador de Descontos de Nao Fiscais], [Totalizador de Acrescimos de Nao Fiscais], [Incidencia Desconto ISSQN], [CNPJ], [IE], [Venda Líquida], [Gravar em Moviment], [Manual], [Nº Loja] FROM [Mapa Resumo Local] WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [CRZ] = @CRZ
+    DELETE FROM [Mapa Resumo Local] WHERE [Nº Serie ECF] = @Nº_Serie_ECF AND [CRZ] = @CRZ
+END
 GO
 CREATE PROCEDURE [Mapa_Resumo_Select]
 @Loja int = NULL
@@ -12443,10 +12473,10 @@ CREATE PROCEDURE [Mapa_Resumo_Update]
 @Data_Movimento datetime = NULL,
 @Nº_Serie_ECF varchar(100) = NULL,
 @MF_Adicional varchar(100) = NULL,
-@Tipo_ECF int = NULL,
+@Tipo_ECF varchar(100) = NULL,
 @Marca_ECF varchar(100) = NULL,
 @Modelo_ECF varchar(100) = NULL,
-@Versao_do_SB int = NULL,
+@Versao_do_SB varchar(100) = NULL,
 @Data_Hora_Instalacao_SB datetime = NULL,
 @Nº_ECF int = NULL,
 @Nº_Ordem_Usuario int = NULL,
@@ -13648,8 +13678,11 @@ WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS
 SELECT [Contador] FROM [pedido] WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL
 GO
 CREATE PROCEDURE [PedidoEntregueGeraNumero]
+@Guid varchar(50) = NULL
 AS
-SELECT * FROM [pedido]
+-- a new delivered-order number, handed to the request @Guid
+INSERT INTO [Pedido Entregue Numeros] ([Guid], [Data]) VALUES (@Guid, GETDATE())
+SELECT [Número Pedido Entregue] FROM [Pedido Entregue Numeros] WHERE [Guid] = @Guid
 GO
 CREATE PROCEDURE [PEDIDOITEM_DESCONTO_UPDATE]
 @Código int = NULL,
@@ -14547,7 +14580,10 @@ CREATE PROCEDURE [Produto_Seleciona_Dados]
 @arzCodigo decimal(18,4) = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Estoque] WHERE [Código Produto] = @arzCodigo AND (@Loja IS NULL OR [Loja] = @Loja)
+-- with the scale flag under the name the sale reads, and the happy hour's "one product only" flag
+-- of the product as a parent (the happy hour screen reads it)
+SELECT E.*, E.[Pesável] AS [Pesavel], (SELECT TOP 1 H.[SomenteUmProduto] FROM [ProdutoHappyHour] H WHERE H.[CodProdutoPai] = E.[Código Produto] AND H.[CodLoja] = E.[Loja]) AS [somenteumproduto]
+FROM [Estoque] E WHERE E.[Código Produto] = @arzCodigo AND (@Loja IS NULL OR E.[Loja] = @Loja)
 GO
 CREATE PROCEDURE [Produto_Seleciona_Dados_Venda]
 @Codigo_Produto_1 float = NULL,
@@ -15151,8 +15187,13 @@ GO
 CREATE PROCEDURE [Recebimento_Verifica_Conta_Fechada]
 @Mesa int = NULL
 AS
--- the closed bill of a table, if it has one (its coupon and the people it was split for)
-SELECT [Mesa], [Nº Cupom], [Nº Pessoas], [Data/Hora Fechamento], [Operador] FROM [Contas Fechadas] WHERE [Mesa] = @Mesa
+-- the closed bill of a table, if it has one (its coupon and the people it was split for), with the
+-- ECF, CER and COO of the table's bill conference (Conta_Update_COO_CER's ECF_CER_COO key on its items)
+SELECT C.[Mesa], C.[Nº Cupom], C.[Nº Pessoas], C.[Data/Hora Fechamento], C.[Operador],
+       SUBSTRING(K.[Chave], 10, 6) AS [COO], SUBSTRING(K.[Chave], 5, 4) AS [CER], SUBSTRING(K.[Chave], 1, 3) AS [Nº ECF]
+FROM [Contas Fechadas] C
+LEFT JOIN (SELECT MAX([Conferencia_Conta_ECF_CER_COO]) AS [Chave] FROM [Movimentação] WHERE [Mesa] = @Mesa) K ON 1 = 1
+WHERE C.[Mesa] = @Mesa
 GO
 CREATE PROCEDURE [Regiao_Cadastro_Inserir]
 @NomeRegiao varchar(100) = NULL,
@@ -15689,7 +15730,7 @@ AS
 -- NULL when the printer lacks the rate or the product is unknown
 SELECT CASE WHEN E.[Tributo] IN ('F', 'I', 'N') THEN 0
             ELSE (SELECT TOP 1 A.[VALOR] FROM [ECF Aliquotas] A
-                  WHERE A.[VALOR] = E.[Imposto] AND ((E.[Tributo] = 'S' AND A.[TIPO] = 1) OR (ISNULL(E.[Tributo], 'T') <> 'S' AND ISNULL(A.[TIPO], 0) = 0))) END AS [totalizador],
+                  WHERE A.[VALOR] = E.[Imposto] AND ((E.[Tributo] = 'S' AND A.[TIPO] = 'S') OR (ISNULL(E.[Tributo], 'T') <> 'S' AND ISNULL(A.[TIPO], 'T') <> 'S'))) END AS [totalizador],
        E.[Tributo], E.[Imposto]
 FROM (SELECT 1 AS [um]) U
 LEFT JOIN [Estoque] E ON E.[Código Produto] = @CodigoProduto AND E.[Loja] = @Loja

@@ -602,7 +602,8 @@ namespace DevExpress.XtraEditors
         public DateTime DateTime { get => EditValue is DateTime d ? d : DateTime.MinValue; set => EditValue = value; }
         public override string Text
         {
-            get => empty ? "" : picker.Text;
+            // a picker that was never shown (its panel hidden) has no text of its own: its value, formatted
+            get => empty ? "" : picker.IsHandleCreated ? picker.Text : picker.Value.ToString(picker.CustomFormat, CultureInfo.CurrentCulture);
             set { if (string.IsNullOrEmpty(value)) EditValue = null; else if (DateTime.TryParse(value, out var d)) EditValue = d; }
         }
         internal override void Show(object v)
@@ -803,6 +804,12 @@ namespace DevExpress.XtraEditors
             }
         }
         internal override void Show(object v) => SelectedIndex = Properties.Items.ToList().FindIndex(i => Equals(i.Value, v));
+        // The text is the checked item's description (RdTipoPedido.Text = "Pedido"); setting it checks that item
+        public override string Text
+        {
+            get { int i = SelectedIndex; return i < 0 ? "" : Properties.Items.ToList()[i].Description; }
+            set => SelectedIndex = Properties.Items.ToList().FindIndex(i => i.Description == value);
+        }
     }
 
     public class XtraPanel : Panel { }

@@ -13,6 +13,8 @@
 #include <sys/stat.h>
 #include <sys/statvfs.h>
 #include <sys/time.h>
+#include <sys/syscall.h>
+#include <strings.h>
 #include <unistd.h>
 #include <utime.h>
 
@@ -20,7 +22,17 @@
 
 static const char *map_path(const char *path, char *buf)
 {
+    /* Mono's Process.Start strips the drive letter of the program it starts (C:\Ms\X\x.exe comes
+       as /Ms/X/x.exe): such a path that is not there is C:/Ms/... under the working folder */
+    if (path && strncasecmp(path, "/ms/", 4) == 0 && syscall(SYS_faccessat, AT_FDCWD, path, F_OK, 0) != 0
+        && strlen(path) < 4090) {
+        strcpy(buf, "C:"); strcpy(buf + 2, path);
+        return buf;
+    }
     if (!path || !strchr(path, '\\')) return path;
+    /* a share of a computer (\\PC\share\...) is the folder PC/share/... of the working folder,
+       as Mono takes such a path */
+    if (path[0] == '\\' && path[1] == '\\') path += 2;
     size_t n = strlen(path);
     if (n >= 4096) return path;
     for (size_t i = 0; i <= n; i++) buf[i] = path[i] == '\\' ? '/' : path[i];
