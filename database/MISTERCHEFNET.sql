@@ -9513,13 +9513,18 @@ AS
 SELECT [Codigo], [Descricao] FROM [BancosBacen] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Descricao] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Controle_Tablita_Carrega_Grade_Funcionario]
+@Loja int = NULL
 AS
-SELECT * FROM [Controle Tablita]
+-- the store's waiters who use pads (tablitas), with their block and the pads left
+SELECT [Código Funcionário], [Nome Funcionário], [Tablita Início], [Tablita Fim], [Tablita Atual], ISNULL([Tablita Fim], 0) - ISNULL([Tablita Atual], 0) AS [Restante]
+FROM [Funcionários] WHERE [Loja] = @Loja AND [Tablita] = 1 ORDER BY [Nome Funcionário]
 GO
 CREATE PROCEDURE [Controle_Tablita_Carrega_Lcto_Funcionario]
-@Codigo float = NULL
+@Atendente int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Controle Tablita] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+-- the blocks of pads handed to the waiter, the last first
+SELECT [Data Operação], [Operador], [Tablita Início], [Tablita Fim] FROM [Tablitas] WHERE [Código Funcionário] = @Atendente AND [Loja] = @Loja ORDER BY [Data Operação] DESC
 GO
 CREATE PROCEDURE [Controle_Tablita_Seleciona_Funcionario]
 @Atendente int = NULL,
