@@ -11,6 +11,7 @@ Public Class Vendas3Tests
     Implements IDisposable
 
     Private Const Garcom As Integer = 99281
+    Private Const Caixa As Integer = 281
 
     Public Sub New()
         Tela.Retaguarda()
@@ -20,10 +21,15 @@ Public Class Vendas3Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         Limpa()
         Tela.Fim()
+        Config.CaixaNumero = ""
     End Sub
 
     Private Shared Sub Limpa()
         Ambiente.Consulta("DELETE FROM [Tablitas] WHERE [Código Funcionário] = " & Garcom & "; " &
+                          "DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = " & Garcom & "; " &
+                          "DELETE FROM [Recebimentos] WHERE [Nº Caixa] = " & Caixa & "; " &
+                          "DELETE FROM [Comissões Local] WHERE [Código Vendedor] = " & Garcom & "; " &
+                          "DELETE FROM [Estoque] WHERE [Nome Produto] = 'TESTE I28B SERVICO'; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
                           "DELETE FROM [Funcionários] WHERE [Código Funcionário] = " & Garcom)
     End Sub
 
@@ -57,4 +63,67 @@ Public Class Vendas3Tests
         Assert.Equal(1, blocos.Rows.Count)
         Assert.Equal("ADMINISTRADOR", CStr(blocos.Rows(0)("Operador")))
     End Sub
+
+    ' J-054-61: a tip of 12,50 for the waiter posted at the table screen (Repique, the amount, the
+    ' waiter's code): the waiter's tip commission and the cash entry of the same receipt; an amount
+    ' of zero is refused with its message
+    <Fact>
+    Public Sub RepiqueLancadoParaOAtendente()
+        Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Loja], [Habilitado]) VALUES (" & Garcom & ", 'TESTE I28B GARCOM', 1, 1); " &
+                          "INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Incluir], [Gravar], [Modulo], [Tela]) VALUES (" & Garcom & ", 1, 1, 1, 'VENDAS', 'VENDAS')")
+        Dim mensagens = MesaAbre(Sub(t)
+                                     ' the till this terminal opened
+                                     Config.CaixaNumero = CStr(Caixa)
+                                     Dim entrada = CType(Membro(t, "txtInputDado"), Control)
+                                     Tela.Clica(t, "btnMenuRepique")
+                                     Assert.Equal("Valor Repique", CType(Membro(t, "lblOperacoes"), Control).Text)
+                                     entrada.Text = "0"
+                                     t.AnalisaEnter(False)
+                                     entrada.Text = "12,50"
+                                     t.AnalisaEnter(False)
+                                     Assert.Equal("Atendente Repique", CType(Membro(t, "lblOperacoes"), Control).Text)
+                                     entrada.Text = CStr(Garcom)
+                                     t.GetType().GetMethod("SelecionaAtendenteDigitado", Flags).Invoke(t, Nothing)
+                                     t.AnalisaEnter(False)
+                                     Application.DoEvents()
+                                 End Sub)
+        Assert.Contains("Digite um valor de repique válido !", mensagens)
+        Dim comissao = Ambiente.Consulta("SELECT [Valor], [Repique], [Nº Cupom] FROM [Comissões Local] WHERE [Código Vendedor] = " & Garcom)
+        Assert.True(comissao.Rows.Count = 1, String.Join(" / ", mensagens))
+        Assert.Equal(12.5D, CDec(comissao.Rows(0)("Valor")))
+        Assert.True(CBool(comissao.Rows(0)("Repique")))
+        Dim recebidos = Ambiente.Consulta("SELECT [Valor Total], [Tipo Pagamento] FROM [Recebimentos] WHERE [Nº Caixa] = " & Caixa)
+        Assert.True(recebidos.Rows.Count = 1, String.Join(" / ", mensagens))
+        Assert.Equal(12.5D, CDec(recebidos.Rows(0)("Valor Total")))
+        Assert.Equal("DINHEIRO", CStr(recebidos.Rows(0)("Tipo Pagamento")))
+    End Sub
+
+    ' the table screen as the sales menu opens it, at its table prompt: the operator's session row
+    ' it checks and the screen's own close
+    Private Shared Function MesaAbre(ByVal passos As Action(Of FRM_Vendas_Cartao_Consumo)) As List(Of String)
+        ComCLS.FrmVenda = "Mesa"
+        ' the service product (999) the table screen needs, where the store lacks it
+        Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 999 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (999, 'TESTE I28B SERVICO', 10, 1, 'F', 'UN')")
+        Licenca_TerminalServer = "0"
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Try
+            Return Tela.Abre(Of FRM_Vendas_Cartao_Consumo)(Sub() FuncoesDados.FrmVendaCartao(Nothing, False),
+                Sub(t)
+                    Try
+                        Dim ate = Date.Now.AddSeconds(20)
+                        While CType(Membro(t, "lblOperacoes"), Control).Text <> "Mesa" AndAlso Date.Now < ate
+                            Application.DoEvents()
+                            Threading.Thread.Sleep(50)
+                        End While
+                        passos(t)
+                    Finally
+                        t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                    End Try
+                End Sub)
+        Finally
+            ComCLS.FrmVenda = Nothing
+        End Try
+    End Function
 End Class
