@@ -9074,7 +9074,8 @@ CREATE PROCEDURE [Conta_Corrente_Seleciona_Saldo]
 @Código_Cliente int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the customer's balance: the credits (Entrada) less the signed tabs (Saida), deleted entries left out
+SELECT ISNULL(SUM(ISNULL([Entrada], 0) - ISNULL([Saida], 0)), 0) AS [Saldo Atual] FROM [Conta Corrente Assinada] WHERE [Código Cliente] = @Código_Cliente AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Contadores_Carrega_Grade]
 AS

@@ -7,7 +7,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
     ''' detaches them. Renaming or retyping any of these fields breaks each Handles clause that
     ''' names it.
     ''' </summary>
-    Friend WithEvents menu As MenuPAF.TaldaviaMenuFiscal
+    Friend WithEvents menu As New MenuPAF.TaldaviaMenuFiscal
     Friend WithEvents cboMenuPaf As DevExpress.XtraBars.BarSubItem
     Friend WithEvents dlfMenu As DevExpress.LookAndFeel.DefaultLookAndFeel
     Friend WithEvents bmrMenu As DevExpress.XtraBars.BarManager

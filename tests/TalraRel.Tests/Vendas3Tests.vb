@@ -12,6 +12,7 @@ Public Class Vendas3Tests
 
     Private Const Garcom As Integer = 99281
     Private Const Caixa As Integer = 281
+    Private Const Cliente As Integer = 99282
 
     Public Sub New()
         Tela.Retaguarda()
@@ -30,6 +31,7 @@ Public Class Vendas3Tests
                           "DELETE FROM [Recebimentos] WHERE [Nº Caixa] = " & Caixa & "; " &
                           "DELETE FROM [Comissões Local] WHERE [Código Vendedor] = " & Garcom & "; " &
                           "DELETE FROM [Estoque] WHERE [Nome Produto] = 'TESTE I28B SERVICO'; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
+                          "DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = " & Cliente & "; DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cliente & "; " &
                           "DELETE FROM [Funcionários] WHERE [Código Funcionário] = " & Garcom)
     End Sub
 
@@ -126,4 +128,31 @@ Public Class Vendas3Tests
             ComCLS.FrmVenda = Nothing
         End Try
     End Function
+
+    ' J-054-62: a customer's signed tabs (Assinadas) found by his code: his name and limit, the two
+    ' entries of his account (a tab of 35,00 and a credit of 10,00) and his balance of -25,00; an
+    ' unknown code shows its message
+    <Fact>
+    Public Sub ContaAssinadaDoClienteComSaldo()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Telefone], [Nome Cliente], [Limite]) VALUES (" & Cliente & ", 1, '1133992802', 'TESTE I28B ASSINADA', '100'); " &
+                          "INSERT INTO [Conta Corrente Assinada] ([Data Operação], [Data Caixa], [Código Cliente], [Loja], [Entrada], [Saida], [Nº Cupom], [Deletado]) VALUES " &
+                          "(GETDATE(), GETDATE(), " & Cliente & ", 1, 0, 35, 99282, 0), (GETDATE(), GETDATE(), " & Cliente & ", 1, 10, 0, NULL, 0)")
+        ComCLS.FrmVenda = "Crédito"
+        Dim nome As String = "", saldo As String = "", linhas As Integer = -1
+        Dim mensagens = Tela.Abre(Of FRM_Conta_Corrente_Assinada)(Sub() Call (New FRM_Conta_Corrente_Assinada).ShowDialog(),
+            Sub(t)
+                Dim codigo = CType(Membro(t, "txtCodigo"), Control)
+                codigo.Text = "99289"
+                t.GetType().GetMethod("FrmEnter", Flags).Invoke(t, {"Código", True})
+                codigo.Text = CStr(Cliente)
+                t.GetType().GetMethod("FrmEnter", Flags).Invoke(t, {"Código", True})
+                nome = CType(Membro(t, "txtNomeCliente"), Control).Text
+                saldo = CType(Membro(t, "txtSaldoAtual"), Control).Text
+                linhas = Membro(t, "GridView2").RowCount
+            End Sub)
+        Assert.Contains("Cliente não cadastrado !", mensagens)
+        Assert.True(nome = "TESTE I28B ASSINADA", String.Join(" / ", mensagens))
+        Assert.Equal(2, linhas)
+        Assert.Contains("-25,00", saldo)
+    End Sub
 End Class
