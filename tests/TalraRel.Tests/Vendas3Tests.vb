@@ -13,6 +13,7 @@ Public Class Vendas3Tests
     Private Const Garcom As Integer = 99281
     Private Const Caixa As Integer = 281
     Private Const Cliente As Integer = 99282
+    Private Const Produto As Integer = 992811
 
     Public Sub New()
         Tela.Retaguarda()
@@ -32,6 +33,7 @@ Public Class Vendas3Tests
                           "DELETE FROM [Comissões Local] WHERE [Código Vendedor] = " & Garcom & "; " &
                           "DELETE FROM [Estoque] WHERE [Nome Produto] = 'TESTE I28B SERVICO'; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
                           "DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = " & Cliente & "; DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cliente & "; " &
+                          "DELETE FROM [Produto Cortesia Cliente] WHERE [Código Cliente] = " & Cliente & "; DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto & "; " &
                           "DELETE FROM [Funcionários] WHERE [Código Funcionário] = " & Garcom)
     End Sub
 
@@ -154,5 +156,33 @@ Public Class Vendas3Tests
         Assert.True(nome = "TESTE I28B ASSINADA", String.Join(" / ", mensagens))
         Assert.Equal(2, linhas)
         Assert.Contains("-25,00", saldo)
+    End Sub
+
+    ' J-054-63: two of a product given to the customer as a courtesy (code, Enter, quantity,
+    ' confirmed): the courtesy is his, not yet handed over; confirming an empty list shows its message
+    <Fact>
+    Public Sub ProdutoCortesiaLancadoParaOCliente()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Telefone], [Nome Cliente]) VALUES (" & Cliente & ", 1, '1133992802', 'TESTE I28B CORTESIA'); " &
+                          "INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (" & Produto & ", 'TESTE I28B CORTESIA', 8, 1, 'F', 'UN')")
+        Dim nome As String = ""
+        Dim mensagens = Tela.Abre(Of FRM_Lanca_Produto_Cortesia_Cliente)(Sub() FuncoesDados.TelaLancaProdutoCortesia(False, False, CStr(Cliente), "1"),
+            Sub(t)
+                nome = CType(Membro(t, "txtNomeCliente"), Control).Text
+                Tela.Clica(t, "btnMenuConfirma")
+                CType(Membro(t, "txtCodigoProduto"), Control).Text = CStr(Produto)
+                t.GetType().GetMethod("BuscaProduto", Flags).Invoke(t, Nothing)
+                CType(Membro(t, "txtQtde"), Control).Text = "2"
+                t.GetType().GetMethod("Filtrar", Flags).Invoke(t, Nothing)
+                Tela.Clica(t, "btnMenuConfirma")
+                t.GetType().GetField("PodeFechar", Flags).SetValue(t, True)
+            End Sub)
+        Assert.True(nome = "TESTE I28B CORTESIA", String.Join(" / ", mensagens))
+        Assert.Contains("Lista sem produtos para ser lançado!", mensagens)
+        Assert.Contains("Produtos lançados com sucesso!", mensagens)
+        Dim cortesias = Ambiente.Consulta("SELECT [Código Produto], [Quantidade], [Entregue], [Operador] FROM [Produto Cortesia Cliente] WHERE [Código Cliente] = " & Cliente & " AND [Loja Cliente] = 1")
+        Assert.Equal(1, cortesias.Rows.Count)
+        Assert.Equal(2D, CDec(cortesias.Rows(0)("Quantidade")))
+        Assert.False(CBool(cortesias.Rows(0)("Entregue")))
+        Assert.Equal("ADMINISTRADOR", CStr(cortesias.Rows(0)("Operador")))
     End Sub
 End Class
