@@ -14,6 +14,7 @@ Public Class Vendas3Tests
     Private Const Caixa As Integer = 281
     Private Const Cliente As Integer = 99282
     Private Const Produto As Integer = 992811
+    Private Const Terminal As Integer = 281
 
     Public Sub New()
         Tela.Retaguarda()
@@ -34,6 +35,7 @@ Public Class Vendas3Tests
                           "DELETE FROM [Estoque] WHERE [Nome Produto] = 'TESTE I28B SERVICO'; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
                           "DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = " & Cliente & "; DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cliente & "; " &
                           "DELETE FROM [Produto Cortesia Cliente] WHERE [Código Cliente] = " & Cliente & "; DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto & "; " &
+                          "DELETE FROM [Movimentação] WHERE [MESA] = " & -Terminal & "; " &
                           "DELETE FROM [Funcionários] WHERE [Código Funcionário] = " & Garcom)
     End Sub
 
@@ -184,5 +186,29 @@ Public Class Vendas3Tests
         Assert.Equal(2D, CDec(cortesias.Rows(0)("Quantidade")))
         Assert.False(CBool(cortesias.Rows(0)("Entregue")))
         Assert.Equal("ADMINISTRADOR", CStr(cortesias.Rows(0)("Operador")))
+    End Sub
+
+    ' J-054-74: the online view of counter sales (Manutenção ▸ Vendas On Line ▸ Balcão) lists the
+    ' terminal selling at its counter; chosen, its items and their total are shown
+    <Fact>
+    Public Sub VendasOnLineDoBalcaoMostraOTerminal()
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([MESA], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Encerrado], [Data/Hora], [Terminal], [loja]) VALUES " &
+                          "(" & -Terminal & ", " & Produto & ", 'TESTE I28B ONLINE', 2, 8, 0, GETDATE(), " & Terminal & ", 1)")
+        Dim itens As Integer = -1
+        Dim total As String = ""
+        ' the menu item's steps once its permission passes
+        ComCLS.FrmVenda = "Balcão"
+        Dim mensagens = Tela.Abre(Of FRM_Visualiza_Vendas_OnLine)(Sub() Call (New FRM_Visualiza_Vendas_OnLine).ShowDialog(),
+            Sub(t)
+                Dim lista = CType(Membro(t, "ListViewMapaTerminais"), ListView)
+                lista.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = CStr(Terminal)).Selected = True
+                Application.DoEvents()
+                itens = Membro(t, "GridControl2").MainView.RowCount
+                total = CType(Membro(t, "txtTotalProdutos"), Control).Text
+                CType(Membro(t, "Timer2"), Timer).Enabled = False
+            End Sub)
+        ComCLS.FrmVenda = Nothing
+        Assert.True(itens = 1, String.Join(" / ", mensagens))
+        Assert.Equal("16,00", total)
     End Sub
 End Class
