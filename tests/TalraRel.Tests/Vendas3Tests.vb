@@ -211,4 +211,28 @@ Public Class Vendas3Tests
         Assert.True(itens = 1, String.Join(" / ", mensagens))
         Assert.Equal("16,00", total)
     End Sub
+
+    ' J-054-59: a valet ticket (Valetes): the prism and the car's plate printed on the valets'
+    ' printer (its spool file); an empty prism shows its message
+    <Fact>
+    Public Sub ValetImpressoComPrismaEPlaca()
+        Dim spool = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/Spool")
+        IO.Directory.CreateDirectory(spool)
+        Dim antes = IO.Directory.GetFiles(spool)
+        Dim mensagens = Tela.Abre(Of FRM_Valetes_Estacionamento)(Sub() FuncoesDados.TelaValetesEstacionamento(False),
+            Sub(t)
+                Tela.Clica(t, "btnMenuContinua")
+                CType(Membro(t, "txtPrisma"), Control).Text = "165"
+                CType(Membro(t, "txtPlaca"), Control).Text = "bhc1312"
+                Tela.Clica(t, "btnMenuContinua")
+            End Sub)
+        Assert.Contains("Coloque o número do prisma!", mensagens)
+        Dim impressos = IO.Directory.GetFiles(spool).Except(antes).ToList()
+        Assert.True(impressos.Count = 1, String.Join(" / ", mensagens))
+        Dim texto = IO.File.ReadAllText(impressos(0), Text.Encoding.Default)
+        Assert.Contains("SERVICO DE VALETES", texto)
+        Assert.Contains("PRISMA..: 165", texto)
+        Assert.Contains("PLACA...: BHC1312", texto)
+        IO.File.Delete(impressos(0))
+    End Sub
 End Class
