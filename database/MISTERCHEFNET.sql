@@ -14518,7 +14518,8 @@ CREATE PROCEDURE [PRODUTO_NUMIDENT_MULTISELECT]
 @SUBGRUPO varchar(100) = NULL,
 @COD_STATUS int = NULL
 AS
-SELECT CONVERT(bit, 0) AS [MARCAR], n.[ID_IDENT], n.[COD_STATUS], n.[Código Produto], e.[Grupo], e.[Subgrupo], e.[Nome Produto], n.[COD_IDENT],
+-- MARCAR: the screen's tick, whose check edit takes 1 for ticked and 0 for not
+SELECT 0 AS [MARCAR], n.[ID_IDENT], n.[COD_STATUS], n.[Código Produto], e.[Grupo], e.[Subgrupo], e.[Nome Produto], n.[COD_IDENT],
        CASE n.[COD_STATUS] WHEN 0 THEN 'Disponível' WHEN 1 THEN 'Em trânsito' WHEN 2 THEN 'Em higienização' WHEN 3 THEN 'Em manutenção' WHEN 4 THEN 'Inativo' END AS [DES_STATUS],
        n.[DT_ATUALIZACAO]
 FROM [PRODUTO_NUMIDENT] n

@@ -36,6 +36,7 @@ Public Class Vendas3Tests
                           "DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = " & Cliente & "; DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cliente & "; " &
                           "DELETE FROM [Produto Cortesia Cliente] WHERE [Código Cliente] = " & Cliente & "; DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto & "; " &
                           "DELETE FROM [Movimentação] WHERE [MESA] = " & -Terminal & "; " &
+                          "DELETE FROM [PRODUTO_NUMIDENT] WHERE [Código Produto] = " & Produto & "; DELETE FROM [HistoricoMovimentacaoEstoque] WHERE [CodigoProduto] = " & Produto & "; " &
                           "DELETE FROM [Funcionários] WHERE [Código Funcionário] = " & Garcom)
     End Sub
 
@@ -234,5 +235,34 @@ Public Class Vendas3Tests
         Assert.Contains("PRISMA..: 165", texto)
         Assert.Contains("PLACA...: BHC1312", texto)
         IO.File.Delete(impressos(0))
+    End Sub
+
+    ' J-054-73: the identifiers' control (Vendas ▸ Controle de Identificadores): a product's unit
+    ' found by the product's code, ticked and sent to maintenance: its status changes and the stock
+    ' loses the unit; saving with none ticked shows its message
+    <Fact>
+    Public Sub IdentificadorEnviadoParaManutencao()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade], [Quantidade Estoque]) VALUES (" & Produto & ", 'TESTE I28B IDENT', 8, 1, 'F', 'UN', 5); " &
+                          "INSERT INTO [PRODUTO_NUMIDENT] ([ID_IDENT], [Código Produto], [COD_STATUS], [Loja], [COD_IDENT]) VALUES (99281, " & Produto & ", 0, 1, 928101)")
+        Dim linhas As Integer = -1
+        Dim mensagens = Tela.Abre(Of FRM_Controle_Comodato)(Sub() FuncoesDados.TelaControleIdentificadores(False, False),
+            Sub(t)
+                CType(Membro(t, "cbBusca"), ComboBox).SelectedIndex = 3
+                CType(Membro(t, "txtBusca"), Control).Text = CStr(Produto)
+                t.GetType().GetMethod("Buscar", Flags).Invoke(t, Nothing)
+                Dim grade = Membro(t, "grdIdentificadores")
+                linhas = grade.RowCount
+                Tela.Clica(t, "btnMenuOperacoesGrava")
+                grade.SetRowCellValue(0, "MARCAR", 1)
+                CType(Membro(t, "cbStatus"), ComboBox).SelectedIndex = 2
+                Tela.Clica(t, "btnMenuOperacoesGrava")
+            End Sub)
+        Assert.True(linhas = 1, String.Join(" / ", mensagens))
+        Assert.Contains("Necessária a seleção de ao menos um identificador para atualização!", mensagens)
+        Assert.Contains("Atualização efetuada com sucesso!", mensagens)
+        Dim unidade = Ambiente.Consulta("SELECT [COD_STATUS], [OPERADOR] FROM [PRODUTO_NUMIDENT] WHERE [ID_IDENT] = 99281")
+        Assert.Equal(3, CInt(unidade.Rows(0)("COD_STATUS")))
+        Assert.Equal("ADMINISTRADOR", CStr(unidade.Rows(0)("OPERADOR")))
+        Assert.Equal(4D, CDec(Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] = " & Produto).Rows(0)(0)))
     End Sub
 End Class
