@@ -7158,7 +7158,8 @@ CREATE PROCEDURE [Cadastro_Portaria_Update_Cartao_Gerado]
 @Lj_Cliente decimal(18,4) = NULL,
 @Maior18 bit = NULL
 AS
-UPDATE [Cartoes Gerados] SET [RG] = @RG, [Nome Cliente] = @Nome, [Nascimento] = @Nascimento, [Homem] = @Homem, [Código Cliente] = @Código_Cliente, [VIP] = @VIP, [Ativado] = @Ativado, [DDD] = @DDD, [Telefone] = @Telefone, [Atualizado] = @Atualizado, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Terminal] = @Terminal_Numero, [Valor Consumação] = @Consumacao1, [Loja Cliente] = @Lj_Cliente, [Maior18] = @Maior18
+-- the guest registered at the door on a generated card, which has now passed the door
+UPDATE [Cartoes Gerados] SET [RG] = @RG, [Nome Cliente] = @Nome, [Nascimento] = @Nascimento, [Homem] = @Homem, [Código Cliente] = @Código_Cliente, [VIP] = @VIP, [Ativado] = @Ativado, [DDD] = @DDD, [Telefone] = @Telefone, [Atualizado] = @Atualizado, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Terminal] = @Terminal_Numero, [Valor Consumação] = @Consumacao1, [Loja Cliente] = @Lj_Cliente, [Maior18] = @Maior18, [Passou Portaria] = 1
 WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Update_Cliente]

@@ -15,6 +15,7 @@ Public Class Vendas3Tests
     Private Const Cliente As Integer = 99282
     Private Const Produto As Integer = 992811
     Private Const Terminal As Integer = 281
+    Private Const Cartao As Integer = 99285
 
     Public Sub New()
         Tela.Retaguarda()
@@ -37,6 +38,7 @@ Public Class Vendas3Tests
                           "DELETE FROM [Produto Cortesia Cliente] WHERE [Código Cliente] = " & Cliente & "; DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto & "; " &
                           "DELETE FROM [Movimentação] WHERE [MESA] = " & -Terminal & "; " &
                           "DELETE FROM [PRODUTO_NUMIDENT] WHERE [Código Produto] = " & Produto & "; DELETE FROM [HistoricoMovimentacaoEstoque] WHERE [CodigoProduto] = " & Produto & "; " &
+                          "DELETE FROM [Cartoes Gerados] WHERE [Cartão] = " & Cartao & "; DELETE FROM [Movimentação] WHERE [MESA] = " & Cartao & "; " &
                           "DELETE FROM [Funcionários] WHERE [Código Funcionário] = " & Garcom)
     End Sub
 
@@ -264,5 +266,28 @@ Public Class Vendas3Tests
         Assert.Equal(3, CInt(unidade.Rows(0)("COD_STATUS")))
         Assert.Equal("ADMINISTRADOR", CStr(unidade.Rows(0)("OPERADOR")))
         Assert.Equal(4D, CDec(Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] = " & Produto).Rows(0)(0)))
+    End Sub
+
+    ' J-054-67: a guest registered at the door on a generated card (card number, name, sex, RG,
+    ' saved): the card carries the guest and has passed the door; saving without a name shows its
+    ' message
+    <Fact>
+    Public Sub ConvidadoRegistradoNaPortaria()
+        Ambiente.Consulta("INSERT INTO [Cartoes Gerados] ([Cartão], [Homem], [Limite], [Passou Portaria]) VALUES (" & Cartao & ", '1', 100, 0)")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Portaria)(Sub() FuncoesDados.TelaPortaria(),
+            Sub(t)
+                CType(Membro(t, "txtCartao"), Control).Text = CStr(Cartao)
+                t.GetType().GetMethod("CarregaNumero", Flags).Invoke(t, {True})
+                CType(Membro(t, "chkHomem"), Object).Checked = True
+                t.GetType().GetMethod("CartaoFinaliza", Flags).Invoke(t, Nothing)
+                CType(Membro(t, "txtNome"), Control).Text = "TESTE I28B PORTARIA"
+                CType(Membro(t, "txtRG"), Control).Text = "99285001"
+                t.GetType().GetMethod("CartaoFinaliza", Flags).Invoke(t, Nothing)
+            End Sub)
+        Assert.Contains("Nome em branco !", mensagens)
+        Dim cartoes = Ambiente.Consulta("SELECT [Nome Cliente], [RG], [Passou Portaria] FROM [Cartoes Gerados] WHERE [Cartão] = " & Cartao)
+        Assert.True(CStr(If(cartoes.Rows(0)("Nome Cliente"), "")) = "TESTE I28B PORTARIA", String.Join(" / ", mensagens))
+        Assert.Equal("99285001", CStr(cartoes.Rows(0)("RG")))
+        Assert.True(CBool(cartoes.Rows(0)("Passou Portaria")))
     End Sub
 End Class
