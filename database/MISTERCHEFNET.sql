@@ -7180,7 +7180,8 @@ CREATE PROCEDURE [Cadastro_Portaria_Update_Cartao_Gerado]
 @Lj_Cliente decimal(18,4) = NULL,
 @Maior18 bit = NULL
 AS
-UPDATE [Cartoes Gerados] SET [RG] = @RG, [Nome Cliente] = @Nome, [Nascimento] = @Nascimento, [Homem] = @Homem, [Código Cliente] = @Código_Cliente, [VIP] = @VIP, [Ativado] = @Ativado, [DDD] = @DDD, [Telefone] = @Telefone, [Atualizado] = @Atualizado, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Terminal] = @Terminal_Numero, [Valor Consumação] = @Consumacao1, [Loja Cliente] = @Lj_Cliente, [Maior18] = @Maior18
+-- the guest registered at the door on a generated card, which has now passed the door
+UPDATE [Cartoes Gerados] SET [RG] = @RG, [Nome Cliente] = @Nome, [Nascimento] = @Nascimento, [Homem] = @Homem, [Código Cliente] = @Código_Cliente, [VIP] = @VIP, [Ativado] = @Ativado, [DDD] = @DDD, [Telefone] = @Telefone, [Atualizado] = @Atualizado, [Data Atualização] = @DataAtualizacao, [Operador] = @Operador, [Terminal] = @Terminal_Numero, [Valor Consumação] = @Consumacao1, [Loja Cliente] = @Lj_Cliente, [Maior18] = @Maior18, [Passou Portaria] = 1
 WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Cadastro_Portaria_Update_Cliente]
@@ -9096,7 +9097,8 @@ CREATE PROCEDURE [Conta_Corrente_Seleciona_Saldo]
 @Código_Cliente int = NULL,
 @Loja int = NULL
 AS
-SELECT * FROM [Conta Corrente Assinada] WHERE (@Código_Cliente IS NULL OR [Código Cliente] = @Código_Cliente) AND (@Loja IS NULL OR [Loja] = @Loja)
+-- the customer's balance: the credits (Entrada) less the signed tabs (Saida), deleted entries left out
+SELECT ISNULL(SUM(ISNULL([Entrada], 0) - ISNULL([Saida], 0)), 0) AS [Saldo Atual] FROM [Conta Corrente Assinada] WHERE [Código Cliente] = @Código_Cliente AND [Loja] = @Loja AND ISNULL([Deletado], 0) = 0
 GO
 CREATE PROCEDURE [Contadores_Carrega_Grade]
 AS
@@ -9536,13 +9538,18 @@ AS
 SELECT [Codigo], [Descricao] FROM [BancosBacen] WHERE (ISNULL(@Codigo, '') IN ('', '0') OR [Codigo] = @Codigo) AND (ISNULL(@Filtro, '') = '' OR [Descricao] LIKE '%' + @Filtro + '%') ORDER BY [Codigo]
 GO
 CREATE PROCEDURE [Controle_Tablita_Carrega_Grade_Funcionario]
+@Loja int = NULL
 AS
-SELECT * FROM [Controle Tablita]
+-- the store's waiters who use pads (tablitas), with their block and the pads left
+SELECT [Código Funcionário], [Nome Funcionário], [Tablita Início], [Tablita Fim], [Tablita Atual], ISNULL([Tablita Fim], 0) - ISNULL([Tablita Atual], 0) AS [Restante]
+FROM [Funcionários] WHERE [Loja] = @Loja AND [Tablita] = 1 ORDER BY [Nome Funcionário]
 GO
 CREATE PROCEDURE [Controle_Tablita_Carrega_Lcto_Funcionario]
-@Codigo float = NULL
+@Atendente int = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Controle Tablita] WHERE (@Codigo IS NULL OR [Codigo] = @Codigo)
+-- the blocks of pads handed to the waiter, the last first
+SELECT [Data Operação], [Operador], [Tablita Início], [Tablita Fim] FROM [Tablitas] WHERE [Código Funcionário] = @Atendente AND [Loja] = @Loja ORDER BY [Data Operação] DESC
 GO
 CREATE PROCEDURE [Controle_Tablita_Seleciona_Funcionario]
 @Atendente int = NULL,
@@ -14582,7 +14589,8 @@ CREATE PROCEDURE [PRODUTO_NUMIDENT_MULTISELECT]
 @SUBGRUPO varchar(100) = NULL,
 @COD_STATUS int = NULL
 AS
-SELECT CONVERT(bit, 0) AS [MARCAR], n.[ID_IDENT], n.[COD_STATUS], n.[Código Produto], e.[Grupo], e.[Subgrupo], e.[Nome Produto], n.[COD_IDENT],
+-- MARCAR: the screen's tick, whose check edit takes 1 for ticked and 0 for not
+SELECT 0 AS [MARCAR], n.[ID_IDENT], n.[COD_STATUS], n.[Código Produto], e.[Grupo], e.[Subgrupo], e.[Nome Produto], n.[COD_IDENT],
        CASE n.[COD_STATUS] WHEN 0 THEN 'Disponível' WHEN 1 THEN 'Em trânsito' WHEN 2 THEN 'Em higienização' WHEN 3 THEN 'Em manutenção' WHEN 4 THEN 'Inativo' END AS [DES_STATUS],
        n.[DT_ATUALIZACAO]
 FROM [PRODUTO_NUMIDENT] n
