@@ -63,8 +63,8 @@ Public Class FRM_Visualiza_Vendas_OnLine
     Private Sub LimpaCampos()
         Try
             Me.txtMesaCartao.Text = ""
-            lblMesaCartao.Text = FuncoesDados.ComCLS.FrmVenda
-            If FuncoesDados.ComCLS.FrmVenda = "Balcão" Then
+            lblMesaCartao.Text = FuncoesDados.UsarCLS.FrmVenda
+            If FuncoesDados.UsarCLS.FrmVenda = "Balcão" Then
                 lblMesaCartao.Text = "Balcão"
 
             End If
@@ -90,7 +90,7 @@ Public Class FRM_Visualiza_Vendas_OnLine
             ' keeps the chosen terminal, so Timer2 keeps refreshing it.
             ListViewMapaTerminais.Items.Clear()
             Dim conexao_sql As New SqlClient.SqlConnection(FuncoesDados.UsarCLS.ConexaoDados)
-            If FuncoesDados.ComCLS.FrmVenda = "Balcão" Then
+            If FuncoesDados.UsarCLS.FrmVenda = "Balcão" Then
                 ' In counter mode a sale is a Movimentação row with Mesa between -8880 and 0, both
                 ' exclusive. Otherwise the terminals come from StatusMesa.
                 sqlstr = "Select distinct(Terminal) from Movimentação where Mesa<0 AND (Mesa > - 8880)"
@@ -142,7 +142,7 @@ Public Class FRM_Visualiza_Vendas_OnLine
 
             Me.txtTotalProdutos.Text = ""
 
-            If FuncoesDados.ComCLS.FrmVenda = "Balcão" Then
+            If FuncoesDados.UsarCLS.FrmVenda = "Balcão" Then
                 ' A counter sale is keyed by the negated terminal number, so terminal 3 becomes
                 ' -3. Empty text makes CDbl throw, which the outer Catch reports.
                 FuncoesDados.UsarCLS.Retorno1 = -CDbl(txtTerminal.Text)
