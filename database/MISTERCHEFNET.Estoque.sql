@@ -63,3 +63,8 @@ AS
 INSERT INTO [BackupArquivoRemessa] ([NomeArquivo], [TextoArquivo]) VALUES (@NomeArquivo, @TextoArquivo)
 SELECT MAX([Id]) FROM [BackupArquivoRemessa] WHERE CAST([NomeArquivo] AS varchar(255)) = @NomeArquivo
 GO
+-- The reasons the stores issue offers (its list opens on the first; a till's waste write-off
+-- takes DESPERDÍCIO, the second)
+INSERT INTO [Motivo Almoxarifado] ([Motivo]) VALUES ('CONSUMO INTERNO')
+INSERT INTO [Motivo Almoxarifado] ([Motivo]) VALUES ('DESPERDÍCIO')
+GO

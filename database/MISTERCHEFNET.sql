@@ -2425,7 +2425,7 @@ CREATE TABLE [Descontos Tipos] (
 )
 GO
 CREATE TABLE [Desperdicio] (
-[OBJECTID] int NULL,
+[OBJECTID] varchar(50) NULL,
 [CodigoProduto] int NULL,
 [Quantidade] decimal(18,4) NULL,
 [Motivo] varchar(255) NULL,
@@ -9251,9 +9251,18 @@ UPDATE [Descontos Tipos] SET [Nome Desconto] = @Nome_Desconto, [Valor Desconto] 
 GO
 CREATE PROCEDURE [Desperdicio_Inserir_Registro]
 @CodigoProduto int = NULL,
-@quantidadeBaixar varchar(255) = NULL
+@Quantidade decimal(18,4) = NULL,
+@CodigoLoja int = NULL,
+@Motivo varchar(255) = NULL,
+@Operador varchar(255) = NULL,
+@Tela varchar(100) = NULL,
+@NumeroTerminal int = NULL,
+@Status int = NULL,
+@ObjectId varchar(50) = NULL
 AS
-INSERT INTO [Desperdicio] ([CodigoProduto]) VALUES (@CodigoProduto)
+-- the wasted quantity of the product, kept for the stock processing to lower
+INSERT INTO [Desperdicio] ([CodigoProduto], [Quantidade], [CodigoLoja], [Motivo], [Operador], [Tela], [NumeroTerminal], [STATUS], [OBJECTID], [DataAtualizacao])
+VALUES (@CodigoProduto, @Quantidade, @CodigoLoja, @Motivo, @Operador, @Tela, @NumeroTerminal, @Status, @ObjectId, GETDATE())
 GO
 CREATE PROCEDURE [Diferencas_Caixa_Inserir]
 @Data_Caixa datetime = NULL,

@@ -197,4 +197,43 @@ Public Class EstoqueTests
         Assert.Equal(CDec(EstoqueCozinha), CDec(transferencia.Rows(0)("Código Estoque Destino")))
     End Sub
 
+    ' J-054-117 and J-054-112: a till's waste write-off (Desperdicio, as the till's Baixa de
+    ' Desperdícios records it) waits for the back office; Produtos ▸ Almoxarifado lists it under
+    ' DESPERDÍCIO, a further product is added, a quantity beyond its stock is refused, and saving
+    ' lowers both stocks and records both issues
+    <Fact>
+    Public Sub DesperdicioDoCaixaBaixadoNoAlmoxarifado()
+        Ambiente.Consulta("DELETE FROM [Desperdicio] WHERE [CodigoProduto] IN (" & Produto1 & ", " & Produto2 & ")")
+        Dim lancado As Boolean
+        Assert.Empty(Ambiente.FechandoMensagens(Sub() lancado = New Desperdicio().InserirDesperdicio(1, CDbl(Produto1), 2, "CAIU NO CHAO", "ADMINISTRADOR", "BALCAO", 1, StatusDesperdicio.Pendente, Guid.NewGuid().ToString())))
+        Assert.True(lancado)
+        Dim visualizacoes = FechaVisualizacoes(New List(Of String))
+        Dim mensagens = Tela.Abre(Of FRM_Saida_Almoxarifado)(
+            Sub() FuncoesDados.TelaSaidaAlmoxarifado(False, False),
+            Sub(t)
+                Try
+                    Assert.Equal("DESPERDÍCIO", CType(Tela.Membro(t, "cboMotivo"), Control).Text)
+                    Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                    Assert.Equal(1, grade.DataRowCount)
+                    DigitaProduto(t, Produto2)
+                    Escreve(t, "txtQtdeTransferencia", "8")
+                    CType(Tela.Membro(t, "btnAdicionar"), Button).PerformClick()
+                    Escreve(t, "txtQtdeTransferencia", "1,5")
+                    CType(Tela.Membro(t, "btnAdicionar"), Button).PerformClick()
+                    Tela.Clica(t, "btnMenuOperacoesGravar")
+                Finally
+                    ' the screen closes only through its exit, answered Yes
+                    GetType(FRM_Saida_Almoxarifado).GetMethod("FrmClose", Tela.Flags).Invoke(t, Nothing)
+                End Try
+            End Sub)
+        visualizacoes.Dispose()
+        Ambiente.Consulta("DELETE FROM [Desperdicio] WHERE [CodigoProduto] IN (" & Produto1 & ", " & Produto2 & ")")
+        IO.File.WriteAllLines("/tmp/i31msg.txt", mensagens)
+        Dim estoque = Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") AND [Loja] = 1 ORDER BY [Código Produto]")
+        Assert.Equal({3D, 3.5D}, estoque.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade Estoque"))).ToArray())
+        Dim saidas = Ambiente.Consulta("SELECT [Quantidade], [Almoxarifado], [Motivo] FROM [Transferencia Estoques] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") ORDER BY [Código Produto]")
+        Assert.Equal({2D, 1.5D}, saidas.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade"))).ToArray())
+        Assert.True(saidas.Rows.Cast(Of DataRow)().All(Function(r) CBool(r("Almoxarifado")) AndAlso CStr(r("Motivo")) = "DESPERDÍCIO"))
+    End Sub
+
 End Class
