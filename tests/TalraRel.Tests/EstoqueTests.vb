@@ -228,7 +228,7 @@ Public Class EstoqueTests
             End Sub)
         visualizacoes.Dispose()
         Ambiente.Consulta("DELETE FROM [Desperdicio] WHERE [CodigoProduto] IN (" & Produto1 & ", " & Produto2 & ")")
-        IO.File.WriteAllLines("/tmp/i31msg.txt", mensagens)
+        Assert.Equal({"Quantidade superior ao disponível !", "Confirma a gravação ?", "Confirma a data em que foi feito este lançamento (" & Today.ToShortDateString() & ") ?"}, mensagens.ToArray())
         Dim estoque = Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") AND [Loja] = 1 ORDER BY [Código Produto]")
         Assert.Equal({3D, 3.5D}, estoque.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade Estoque"))).ToArray())
         Dim saidas = Ambiente.Consulta("SELECT [Quantidade], [Almoxarifado], [Motivo] FROM [Transferencia Estoques] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") ORDER BY [Código Produto]")
