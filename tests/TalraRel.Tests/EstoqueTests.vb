@@ -39,6 +39,7 @@ Public Class EstoqueTests
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] = '" & Fornecedor & "'")
         Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] = '" & Fornecedor & "'")
         Ambiente.Consulta("DELETE FROM [Inventario] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
+        Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] = 'TESTE I31 GRUPO'")
         Ambiente.Consulta("DELETE FROM [Estoque Cadastro] WHERE [Código Estoque] = " & EstoqueCozinha)
         Ambiente.Consulta("DELETE FROM [Estoque Auxiliar] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
         Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
@@ -234,6 +235,30 @@ Public Class EstoqueTests
         Dim saidas = Ambiente.Consulta("SELECT [Quantidade], [Almoxarifado], [Motivo] FROM [Transferencia Estoques] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") ORDER BY [Código Produto]")
         Assert.Equal({2D, 1.5D}, saidas.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade"))).ToArray())
         Assert.True(saidas.Rows.Cast(Of DataRow)().All(Function(r) CBool(r("Almoxarifado")) AndAlso CStr(r("Motivo")) = "DESPERDÍCIO"))
+    End Sub
+
+    ' J-054-116 Produtos ▸ Reajuste de Preço: a 10% rise for a group raises its products' sale
+    ' prices, and only theirs
+    <Fact>
+    Public Sub ReajusteDePrecoDoGrupo()
+        Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Grupo], [Descrição], [Loja]) VALUES ('GRUPO', 'TESTE I31 GRUPO', 1)")
+        Ambiente.Consulta("UPDATE [Estoque] SET [Grupo] = 'TESTE I31 OUTRO' WHERE [Código Produto] = " & Produto2)
+        Dim confirmadas As New List(Of String)
+        Dim sim = FinanceiroTests.RespondeSim(confirmadas, "Reajustar preço", "Tem certeza")
+        Dim mensagens = Tela.Abre(Of FRM_Ajuste_Preco_Produto)(
+            Sub() FuncoesDados.TelaReajustePrecoProduto(False, False),
+            Sub(t)
+                CType(Tela.Membro(t, "chkGrupo"), CheckBox).Checked = True
+                Escreve(t, "cbGrupo", "TESTE I31 GRUPO")
+                CType(Tela.Membro(t, "ChkPercentual"), CheckBox).Checked = True
+                Escreve(t, "txtReajuste", "10")
+                Tela.Clica(t, "btnMenuReajustar")
+            End Sub)
+        sim.Dispose()
+        Assert.Equal(2, confirmadas.Count)
+        Assert.Equal({"Preço reajustado com sucesso !"}, mensagens.ToArray())
+        Dim precos = Ambiente.Consulta("SELECT [Preço Venda] FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") AND [Loja] = 1 ORDER BY [Código Produto]")
+        Assert.Equal({5.5D, 5D}, precos.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Preço Venda"))).ToArray())
     End Sub
 
 End Class
