@@ -31,6 +31,7 @@ Public Class FinanceiroTests
     Private Shared ReadOnly Ini As String = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/SelleRioNet/Sellerionet.ini")
 
     Private Const LojaFranquia As String = "9131"
+    Private Const ContaDestino As String = "9132"
 
     Private Shared Sub Limpa()
         If IO.File.Exists(Ini) Then IO.File.Delete(Ini)
@@ -41,8 +42,8 @@ Public Class FinanceiroTests
         Ambiente.Consulta("DELETE FROM [Formas de Pagamento] WHERE [Nome Forma Pagamento] = 'DEBITO AUTOMATICO' AND [Código Forma Pagamento] = 9131")
         Ambiente.Consulta("UPDATE [Lojas] SET [Central] = 0 WHERE [Código Loja] = 1")
         Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Operador Abertura] = 'TESTE I31'")
-        Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Código Conta] = " & Conta)
-        Ambiente.Consulta("DELETE FROM [Livro Caixa] WHERE [Código Conta] = " & Conta)
+        Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Código Conta] IN (" & Conta & ", " & ContaDestino & ")")
+        Ambiente.Consulta("DELETE FROM [Livro Caixa] WHERE [Código Conta] IN (" & Conta & ", " & ContaDestino & ")")
         Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] = '" & Credor & "'")
     End Sub
 
@@ -188,6 +189,41 @@ Public Class FinanceiroTests
         Assert.Contains(vencimento.ToString("yyyyMMdd"), linhas(1))
         Assert.Contains("000000000050000", linhas(1))
         Assert.True(CBool(Ambiente.Consulta("SELECT [RemessaGerada] FROM [ControleRemessaDebitoAutomatico] WHERE [CodigoLoja] = " & LojaFranquia).Rows(0)(0)))
+    End Sub
+
+    ' J-054-121 Financeiro ▸ Livro Caixa: a withdrawal marked as a transfer goes out of one account
+    ' and into the account chosen as its destination
+    <Fact>
+    Public Sub TransferenciaEntreContasNoLivroCaixa()
+        Ambiente.Consulta("INSERT INTO [Contas Financeiras] ([Código Conta], [Nome Conta], [Loja]) VALUES (" & ContaDestino & ", 'TESTE I31 POUPANCA', 1)")
+        Dim destino As Timer = Nothing
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Livro_Caixa)(
+            Sub() FuncoesDados.TelaCadastroLivroCaixa(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "cbNomeConta"), ComboBox).SelectedValue = CInt(Conta)
+                Escreve(t, "txtDataLancamento", Today.ToShortDateString())
+                Escreve(t, "txtDataEmissao", Today.ToShortDateString())
+                Escreve(t, "txtDataEmissaoNovo", Today.ToShortDateString())
+                Escreve(t, "txtEntrada", "")
+                Escreve(t, "txtSaida", "100,00")
+                Escreve(t, "txtHistorico1", "TRANSFERENCIA POUPANCA")
+                Escreve(t, "txtPlanoContas1", "TRANSFERENCIAS")
+                Escreve(t, "txtPlanoContas2", "POUPANCA")
+                CType(Tela.Membro(t, "chkTransferencia"), CheckBox).Checked = True
+                destino = Conduz(Of FRM_Cadastro_Livro_Caixa_Transferencia)(
+                    Sub(d)
+                        CType(Tela.Membro(d, "cbNomeContaDestino"), ComboBox).SelectedValue = CInt(ContaDestino)
+                        GetType(FRM_Cadastro_Livro_Caixa_Transferencia).GetMethod("FinalizaEscolha", Tela.Flags).Invoke(d, Nothing)
+                    End Sub)
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        destino.Dispose()
+        Assert.Equal({"Inserir registro ?", "Deseja cadastrar mais fichas ?"}, mensagens.ToArray())
+        Dim livro = Ambiente.Consulta("SELECT [Código Conta], [Entrada], [Saida], [Histórico1] FROM [Livro Caixa] WHERE [Código Conta] IN (" & Conta & ", " & ContaDestino & ") AND [Histórico1] = 'TRANSFERENCIA POUPANCA' ORDER BY [Código Conta]")
+        Assert.Equal(2, livro.Rows.Count)
+        Assert.Equal(100D, CDec(livro.Rows(0)("Saida")))
+        Assert.Equal(100D, CDec(livro.Rows(1)("Entrada")))
     End Sub
 
 End Class
