@@ -68,3 +68,36 @@ GO
 INSERT INTO [Motivo Almoxarifado] ([Motivo]) VALUES ('CONSUMO INTERNO')
 INSERT INTO [Motivo Almoxarifado] ([Motivo]) VALUES ('DESPERDÍCIO')
 GO
+-- Receivables calendar: compensating a receipt, and the change of its fee, due date or account
+CREATE PROCEDURE [Calendario_Recebimento_Compensar]
+@Controle int = NULL,
+@Loja int = NULL,
+@Compensado bit = NULL,
+@Operador varchar(100) = NULL,
+@DataCompensacao datetime = NULL
+AS
+-- unused: @Operador @DataCompensacao ([Recebimentos] keeps who sold and when, not who compensated; the cash-book entry keeps them)
+UPDATE [Recebimentos] SET [Compensado] = @Compensado WHERE [N Controle] = @Controle AND [Loja] = @Loja
+GO
+CREATE PROCEDURE [Calendario_Recebimento_Update]
+@Controle int = NULL,
+@Loja int = NULL,
+@DataCaixa datetime = NULL,
+@Caixa int = NULL,
+@Fechamento int = NULL,
+@TipoPagamento varchar(100) = NULL,
+@Compensado bit = NULL,
+@Operador varchar(100) = NULL,
+@ContaDeposito int = NULL,
+@DataVencimento datetime = NULL,
+@ValorLiquido decimal(18,4) = NULL,
+@TaxaAntiga decimal(18,4) = NULL,
+@Taxa decimal(18,4) = NULL,
+@DataAlteracao datetime = NULL
+AS
+-- unused: @DataCaixa @Caixa @Fechamento @TipoPagamento (the receipt is found by its control number and store), @Operador @TaxaAntiga @DataAlteracao (no change log is kept)
+UPDATE [Recebimentos] SET [Compensado] = @Compensado, [Conta Depósito] = @ContaDeposito,
+[Nome Conta] = (SELECT TOP 1 [Nome Conta] FROM [Contas Financeiras] WHERE [Código Conta] = @ContaDeposito AND [Loja] = @Loja),
+[Data Vencimento] = @DataVencimento, [Valor Líquido] = @ValorLiquido, [Taxa] = @Taxa
+WHERE [N Controle] = @Controle AND [Loja] = @Loja
+GO

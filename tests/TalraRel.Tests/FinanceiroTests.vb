@@ -36,7 +36,7 @@ Public Class FinanceiroTests
     Private Shared Sub Limpa()
         If IO.File.Exists(Ini) Then IO.File.Delete(Ini)
         Ambiente.Consulta("DELETE FROM [ControleRemessaDebitoAutomatico] WHERE [CodigoLoja] = " & LojaFranquia)
-        Ambiente.Consulta("DELETE FROM [Recebimentos] WHERE [Conta Depósito] = " & Conta)
+        Ambiente.Consulta("DELETE FROM [Recebimentos] WHERE [Conta Depósito] = " & Conta & " OR [N Controle] IN (913101, 913102)")
         Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] = " & LojaFranquia)
         Ambiente.Consulta("DELETE FROM [BancosBacen] WHERE [Codigo] = 913")
         Ambiente.Consulta("DELETE FROM [Formas de Pagamento] WHERE [Nome Forma Pagamento] = 'DEBITO AUTOMATICO' AND [Código Forma Pagamento] = 9131")
@@ -224,6 +224,37 @@ Public Class FinanceiroTests
         Assert.Equal(2, livro.Rows.Count)
         Assert.Equal(100D, CDec(livro.Rows(0)("Saida")))
         Assert.Equal(100D, CDec(livro.Rows(1)("Entrada")))
+    End Sub
+
+    ' J-054-120 Financeiro ▸ Calendário Recebimentos: cash cannot be compensated (the program says
+    ' so); a cheque due today is compensated, marked so, and enters its deposit account's cash book
+    <Fact>
+    Public Sub RecebimentoCompensadoEntraNoLivroCaixa()
+        For Each r In {New String() {"913101", "DINHEIRO"}, New String() {"913102", "CHEQUE"}}
+            Ambiente.Consulta("INSERT INTO [Recebimentos] ([N Controle], [Loja], [Tipo Pagamento], [Data Vencimento], [Valor Total], [Taxa], [Valor Líquido], [Conta Depósito], [Nome Conta], [Data Caixa], [Nº Caixa], [Nº Fechamento], [Cartão], [Ticket], [Data/Hora Abertura], [Plano Contas 1], [Plano Contas 2], [Compensado]) " &
+                              "VALUES (" & r(0) & ", 1, '" & r(1) & "', CAST(GETDATE() AS date), 50, 0, 50, " & Conta & ", '" & NomeConta & "', CAST(GETDATE() AS date), 1, 7, 0, 0, GETDATE(), 'RECEITAS', 'VENDAS', 0)")
+        Next
+        Dim mensagens = Tela.Abre(Of FRM_Calendario_Recebimento)(
+            Sub()
+                Dim newFRM As New FRM_Calendario_Recebimento
+                newFRM.ShowDialog()
+            End Sub,
+            Sub(t)
+                CType(Tela.Membro(t, "btnFiltrar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                For Each controle In {913101, 913102}
+                    Dim grade = CType(Tela.Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                    For i = 0 To grade.DataRowCount - 1
+                        If CInt(grade.GetRowCellValue(i, "N Controle")) = controle Then grade.FocusedRowHandle = i
+                    Next
+                    Assert.Equal(controle, CInt(grade.GetRowCellValue(grade.FocusedRowHandle, "N Controle")))
+                    Tela.Clica(t, "btnMenuCompensar")
+                Next
+            End Sub)
+        Assert.Equal({"Este recebimento nao pode ser modificado !", "Compensar ?"}, mensagens.ToArray())
+        Dim compensados = Ambiente.Consulta("SELECT [Compensado] FROM [Recebimentos] WHERE [N Controle] IN (913101, 913102) ORDER BY [N Controle]")
+        Assert.Equal({False, True}, compensados.Rows.Cast(Of DataRow)().Select(Function(r) CBool(r(0))).ToArray())
+        Dim livro = Ambiente.Consulta("SELECT [Entrada] FROM [Livro Caixa] WHERE [Código Conta] = " & Conta & " AND [Entrada] = 50")
+        Assert.Equal(1, livro.Rows.Count)
     End Sub
 
 End Class
