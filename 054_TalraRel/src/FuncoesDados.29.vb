@@ -533,9 +533,9 @@ Partial Public Module FuncoesDados
 
             Dim clid As Guid
             clid = New Guid("6552876E-0C0F-4A1D-885B-4388E37E188D")
-            ' The component is created late-bound from its CLSID, so CobreBemX must be registered
-            ' as a COM server on the terminal.
-            cbx = Activator.CreateInstance(System.Type.GetTypeFromCLSID(clid))
+            ' The component is created late-bound by its ProgId (the class of that CLSID), as Mono
+            ' has no COM activation by CLSID.
+            cbx = CreateObject("CobreBemX.ContaCorrente")
 
             cbx.ArquivoLicenca = "C:\Ms\MisterChefNet\Boletos\12345678000190-341-175.conf"
 

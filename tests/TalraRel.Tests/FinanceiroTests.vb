@@ -41,6 +41,8 @@ Public Class FinanceiroTests
         Ambiente.Consulta("DELETE FROM [BancosBacen] WHERE [Codigo] = 913")
         Ambiente.Consulta("DELETE FROM [Formas de Pagamento] WHERE [Nome Forma Pagamento] = 'DEBITO AUTOMATICO' AND [Código Forma Pagamento] = 9131")
         Ambiente.Consulta("UPDATE [Lojas] SET [Central] = 0 WHERE [Código Loja] = 1")
+        Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] = 'TESTE I31 PIZZA'")
+        Ambiente.Consulta("DELETE FROM [Recebimentos] WHERE [Tipo Pagamento] = 'BOLETO' AND [Plano Contas 2] = 'ROYALT FRANQUIA'")
         Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Operador Abertura] = 'TESTE I31'")
         Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Código Conta] IN (" & Conta & ", " & ContaDestino & ")")
         Ambiente.Consulta("DELETE FROM [Livro Caixa] WHERE [Código Conta] IN (" & Conta & ", " & ContaDestino & ")")
@@ -255,6 +257,43 @@ Public Class FinanceiroTests
         Assert.Equal({False, True}, compensados.Rows.Cast(Of DataRow)().Select(Function(r) CBool(r(0))).ToArray())
         Dim livro = Ambiente.Consulta("SELECT [Entrada] FROM [Livro Caixa] WHERE [Código Conta] = " & Conta & " AND [Entrada] = 50")
         Assert.Equal(1, livro.Rows.Count)
+    End Sub
+
+    ' J-054-123 royalty bank slips (report 8, Taxa de Franquia ▸ Imprime Boleto): the slip for the
+    ' store's fees goes to CobreBemX, whose licence (the vendor's file for the bank account) cannot
+    ' be had, so the job ends with the program's own message and records no receivable
+    <Fact>
+    Public Sub BoletoDeRoyaltyRecusadoSemLicencaDoCobreBemX()
+        Licenca_Multilojas = True
+        Licenca_Multilojas_QTDE = 10
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Composição]) VALUES (993108, 'TESTE I31 PIZZA', 2, 20, 1, '2026-10-09', 0)")
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_RelatorioTaxaFranquia)(
+                Sub()
+                    Dim lista As New FRM_Relatorios
+                    lista.Show()
+                    Try
+                        Dim relatorios = CType(Tela.Membro(lista, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                        relatorios.FocusedRowHandle = Enumerable.Range(0, relatorios.DataRowCount).First(Function(i) relatorios.GetRowCellDisplayText(i, "Numero Relatorio") = "8")
+                        Tela.Clica(lista, "btnMenuOperacoesSeleciona")
+                    Finally
+                        lista.Close()
+                    End Try
+                End Sub,
+                Sub(t)
+                    Dim lojas = CType(Tela.Membro(t, "GridView5"), DevExpress.XtraGrid.Views.Grid.GridView)
+                    lojas.SetRowCellValue(Enumerable.Range(0, lojas.DataRowCount).Single(Function(i) lojas.GetRowCellDisplayText(i, "Código Loja") = "1"), "Marcar", True)
+                    CType(Tela.Membro(t, "txtDataInicio"), DevExpress.XtraEditors.DateEdit).DateTime = CDate("2026-10-09")
+                    CType(Tela.Membro(t, "txtDataFim"), DevExpress.XtraEditors.DateEdit).DateTime = CDate("2026-10-09")
+                    CType(Tela.Membro(t, "btFiltrar"), Control).GetType().GetMethod("PerformClick").Invoke(Tela.Membro(t, "btFiltrar"), Nothing)
+                    Assert.True(CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView).DataRowCount > 0)
+                    Tela.Clica(t, "btnMenuImprimeBoleto")
+                End Sub)
+            Assert.Equal({"Licença do CobreBemX inválida: C:\Ms\MisterChefNet\Boletos\12345678000190-341-175.conf", "Erro ao gerar boleto da loja LOJA 1"}, mensagens.ToArray())
+            Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Recebimentos] WHERE [Tipo Pagamento] = 'BOLETO' AND [Plano Contas 2] = 'ROYALT FRANQUIA'").Rows.Count)
+        Finally
+            Licenca_Multilojas = False
+        End Try
     End Sub
 
 End Class
