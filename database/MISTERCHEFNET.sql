@@ -2543,7 +2543,7 @@ CREATE TABLE [Descontos Tipos] (
 )
 GO
 CREATE TABLE [Desperdicio] (
-[OBJECTID] int NULL,
+[OBJECTID] varchar(50) NULL,
 [CodigoProduto] int NULL,
 [Quantidade] decimal(18,4) NULL,
 [Motivo] varchar(255) NULL,
@@ -9800,7 +9800,7 @@ CREATE PROCEDURE [Desperdicio_Inserir_Registro]
 @Tela varchar(100) = NULL,
 @NumeroTerminal int = NULL,
 @Status int = NULL,
-@ObjectId int = NULL
+@ObjectId varchar(50) = NULL
 AS
 -- the wasted quantity of the product, kept for the stock processing to lower
 INSERT INTO [Desperdicio] ([CodigoProduto], [Quantidade], [CodigoLoja], [Motivo], [Operador], [Tela], [NumeroTerminal], [STATUS], [OBJECTID], [DataAtualizacao])

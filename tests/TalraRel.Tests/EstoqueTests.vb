@@ -39,6 +39,7 @@ Public Class EstoqueTests
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] = '" & Fornecedor & "'")
         Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] = '" & Fornecedor & "'")
         Ambiente.Consulta("DELETE FROM [Inventario] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
+        Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] = 'TESTE I31 GRUPO'")
         Ambiente.Consulta("DELETE FROM [Estoque Cadastro] WHERE [Código Estoque] = " & EstoqueCozinha)
         Ambiente.Consulta("DELETE FROM [Estoque Auxiliar] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
         Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
@@ -195,6 +196,69 @@ Public Class EstoqueTests
         Assert.Equal(1, transferencia.Rows.Count)
         Assert.Equal(2D, CDec(transferencia.Rows(0)("Quantidade")))
         Assert.Equal(CDec(EstoqueCozinha), CDec(transferencia.Rows(0)("Código Estoque Destino")))
+    End Sub
+
+    ' J-054-117 and J-054-112: a till's waste write-off (Desperdicio, as the till's Baixa de
+    ' Desperdícios records it) waits for the back office; Produtos ▸ Almoxarifado lists it under
+    ' DESPERDÍCIO, a further product is added, a quantity beyond its stock is refused, and saving
+    ' lowers both stocks and records both issues
+    <Fact>
+    Public Sub DesperdicioDoCaixaBaixadoNoAlmoxarifado()
+        Ambiente.Consulta("DELETE FROM [Desperdicio] WHERE [CodigoProduto] IN (" & Produto1 & ", " & Produto2 & ")")
+        Dim lancado As Boolean
+        Assert.Empty(Ambiente.FechandoMensagens(Sub() lancado = New Desperdicio().InserirDesperdicio(1, CDbl(Produto1), 2, "CAIU NO CHAO", "ADMINISTRADOR", "BALCAO", 1, StatusDesperdicio.Pendente, Guid.NewGuid().ToString())))
+        Assert.True(lancado)
+        Dim visualizacoes = FechaVisualizacoes(New List(Of String))
+        Dim mensagens = Tela.Abre(Of FRM_Saida_Almoxarifado)(
+            Sub() FuncoesDados.TelaSaidaAlmoxarifado(False, False),
+            Sub(t)
+                Try
+                    Assert.Equal("DESPERDÍCIO", CType(Tela.Membro(t, "cboMotivo"), Control).Text)
+                    Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                    Assert.Equal(1, grade.DataRowCount)
+                    DigitaProduto(t, Produto2)
+                    Escreve(t, "txtQtdeTransferencia", "8")
+                    CType(Tela.Membro(t, "btnAdicionar"), Button).PerformClick()
+                    Escreve(t, "txtQtdeTransferencia", "1,5")
+                    CType(Tela.Membro(t, "btnAdicionar"), Button).PerformClick()
+                    Tela.Clica(t, "btnMenuOperacoesGravar")
+                Finally
+                    ' the screen closes only through its exit, answered Yes
+                    GetType(FRM_Saida_Almoxarifado).GetMethod("FrmClose", Tela.Flags).Invoke(t, Nothing)
+                End Try
+            End Sub)
+        visualizacoes.Dispose()
+        Ambiente.Consulta("DELETE FROM [Desperdicio] WHERE [CodigoProduto] IN (" & Produto1 & ", " & Produto2 & ")")
+        Assert.Equal({"Quantidade superior ao disponível !", "Confirma a gravação ?", "Confirma a data em que foi feito este lançamento (" & Today.ToShortDateString() & ") ?"}, mensagens.ToArray())
+        Dim estoque = Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") AND [Loja] = 1 ORDER BY [Código Produto]")
+        Assert.Equal({3D, 3.5D}, estoque.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade Estoque"))).ToArray())
+        Dim saidas = Ambiente.Consulta("SELECT [Quantidade], [Almoxarifado], [Motivo] FROM [Transferencia Estoques] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") ORDER BY [Código Produto]")
+        Assert.Equal({2D, 1.5D}, saidas.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade"))).ToArray())
+        Assert.True(saidas.Rows.Cast(Of DataRow)().All(Function(r) CBool(r("Almoxarifado")) AndAlso CStr(r("Motivo")) = "DESPERDÍCIO"))
+    End Sub
+
+    ' J-054-116 Produtos ▸ Reajuste de Preço: a 10% rise for a group raises its products' sale
+    ' prices, and only theirs
+    <Fact>
+    Public Sub ReajusteDePrecoDoGrupo()
+        Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Grupo], [Descrição], [Loja]) VALUES ('GRUPO', 'TESTE I31 GRUPO', 1)")
+        Ambiente.Consulta("UPDATE [Estoque] SET [Grupo] = 'TESTE I31 OUTRO' WHERE [Código Produto] = " & Produto2)
+        Dim confirmadas As New List(Of String)
+        Dim sim = FinanceiroTests.RespondeSim(confirmadas, "Reajustar preço", "Tem certeza")
+        Dim mensagens = Tela.Abre(Of FRM_Ajuste_Preco_Produto)(
+            Sub() FuncoesDados.TelaReajustePrecoProduto(False, False),
+            Sub(t)
+                CType(Tela.Membro(t, "chkGrupo"), CheckBox).Checked = True
+                Escreve(t, "cbGrupo", "TESTE I31 GRUPO")
+                CType(Tela.Membro(t, "ChkPercentual"), CheckBox).Checked = True
+                Escreve(t, "txtReajuste", "10")
+                Tela.Clica(t, "btnMenuReajustar")
+            End Sub)
+        sim.Dispose()
+        Assert.Equal(2, confirmadas.Count)
+        Assert.Equal({"Preço reajustado com sucesso !"}, mensagens.ToArray())
+        Dim precos = Ambiente.Consulta("SELECT [Preço Venda] FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") AND [Loja] = 1 ORDER BY [Código Produto]")
+        Assert.Equal({5.5D, 5D}, precos.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Preço Venda"))).ToArray())
     End Sub
 
 End Class

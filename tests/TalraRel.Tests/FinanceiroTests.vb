@@ -31,18 +31,21 @@ Public Class FinanceiroTests
     Private Shared ReadOnly Ini As String = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/SelleRioNet/Sellerionet.ini")
 
     Private Const LojaFranquia As String = "9131"
+    Private Const ContaDestino As String = "9132"
 
     Private Shared Sub Limpa()
         If IO.File.Exists(Ini) Then IO.File.Delete(Ini)
         Ambiente.Consulta("DELETE FROM [ControleRemessaDebitoAutomatico] WHERE [CodigoLoja] = " & LojaFranquia)
-        Ambiente.Consulta("DELETE FROM [Recebimentos] WHERE [Conta Depósito] = " & Conta)
+        Ambiente.Consulta("DELETE FROM [Recebimentos] WHERE [Conta Depósito] = " & Conta & " OR [N Controle] IN (913101, 913102)")
         Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] = " & LojaFranquia)
         Ambiente.Consulta("DELETE FROM [BancosBacen] WHERE [Codigo] = 913")
         Ambiente.Consulta("DELETE FROM [Formas de Pagamento] WHERE [Nome Forma Pagamento] = 'DEBITO AUTOMATICO' AND [Código Forma Pagamento] = 9131")
         Ambiente.Consulta("UPDATE [Lojas] SET [Central] = 0 WHERE [Código Loja] = 1")
+        Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] = 'TESTE I31 PIZZA'")
+        Ambiente.Consulta("DELETE FROM [Recebimentos] WHERE [Tipo Pagamento] = 'BOLETO' AND [Plano Contas 2] = 'ROYALT FRANQUIA'")
         Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Operador Abertura] = 'TESTE I31'")
-        Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Código Conta] = " & Conta)
-        Ambiente.Consulta("DELETE FROM [Livro Caixa] WHERE [Código Conta] = " & Conta)
+        Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Código Conta] IN (" & Conta & ", " & ContaDestino & ")")
+        Ambiente.Consulta("DELETE FROM [Livro Caixa] WHERE [Código Conta] IN (" & Conta & ", " & ContaDestino & ")")
         Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] = '" & Credor & "'")
     End Sub
 
@@ -99,6 +102,23 @@ Public Class FinanceiroTests
             End Sub)
         pagamento.Dispose()
         Return mensagens
+    End Function
+
+    ''' <summary>Answers Yes to the message boxes whose text starts with one of the texts, before
+    ''' the screen's driver answers them with their default button (No for these).</summary>
+    Friend Shared Function RespondeSim(ByVal respostas As List(Of String), ByVal ParamArray textos As String()) As Timer
+        Dim relogio As New Timer With {.Interval = 40}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                         Dim texto = CStr(Tela.Membro(f, "msgbox_text"))
+                                         If textos.Any(Function(t) texto.StartsWith(t)) Then
+                                             respostas.Add(texto)
+                                             CType(Tela.Membro(f, "buttons"), Button())(0).PerformClick()
+                                         End If
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Return relogio
     End Function
 
     ' J-054-119 Financeiro ▸ Calendário Contas a Pagar: a bill due today is paid from a financial
@@ -171,6 +191,109 @@ Public Class FinanceiroTests
         Assert.Contains(vencimento.ToString("yyyyMMdd"), linhas(1))
         Assert.Contains("000000000050000", linhas(1))
         Assert.True(CBool(Ambiente.Consulta("SELECT [RemessaGerada] FROM [ControleRemessaDebitoAutomatico] WHERE [CodigoLoja] = " & LojaFranquia).Rows(0)(0)))
+    End Sub
+
+    ' J-054-121 Financeiro ▸ Livro Caixa: a withdrawal marked as a transfer goes out of one account
+    ' and into the account chosen as its destination
+    <Fact>
+    Public Sub TransferenciaEntreContasNoLivroCaixa()
+        Ambiente.Consulta("INSERT INTO [Contas Financeiras] ([Código Conta], [Nome Conta], [Loja]) VALUES (" & ContaDestino & ", 'TESTE I31 POUPANCA', 1)")
+        Dim destino As Timer = Nothing
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Livro_Caixa)(
+            Sub() FuncoesDados.TelaCadastroLivroCaixa(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "cbNomeConta"), ComboBox).SelectedValue = CInt(Conta)
+                Escreve(t, "txtDataLancamento", Today.ToShortDateString())
+                Escreve(t, "txtDataEmissao", Today.ToShortDateString())
+                Escreve(t, "txtDataEmissaoNovo", Today.ToShortDateString())
+                Escreve(t, "txtEntrada", "")
+                Escreve(t, "txtSaida", "100,00")
+                Escreve(t, "txtHistorico1", "TRANSFERENCIA POUPANCA")
+                Escreve(t, "txtPlanoContas1", "TRANSFERENCIAS")
+                Escreve(t, "txtPlanoContas2", "POUPANCA")
+                CType(Tela.Membro(t, "chkTransferencia"), CheckBox).Checked = True
+                destino = Conduz(Of FRM_Cadastro_Livro_Caixa_Transferencia)(
+                    Sub(d)
+                        CType(Tela.Membro(d, "cbNomeContaDestino"), ComboBox).SelectedValue = CInt(ContaDestino)
+                        GetType(FRM_Cadastro_Livro_Caixa_Transferencia).GetMethod("FinalizaEscolha", Tela.Flags).Invoke(d, Nothing)
+                    End Sub)
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        destino.Dispose()
+        Assert.Equal({"Inserir registro ?", "Deseja cadastrar mais fichas ?"}, mensagens.ToArray())
+        Dim livro = Ambiente.Consulta("SELECT [Código Conta], [Entrada], [Saida], [Histórico1] FROM [Livro Caixa] WHERE [Código Conta] IN (" & Conta & ", " & ContaDestino & ") AND [Histórico1] = 'TRANSFERENCIA POUPANCA' ORDER BY [Código Conta]")
+        Assert.Equal(2, livro.Rows.Count)
+        Assert.Equal(100D, CDec(livro.Rows(0)("Saida")))
+        Assert.Equal(100D, CDec(livro.Rows(1)("Entrada")))
+    End Sub
+
+    ' J-054-120 Financeiro ▸ Calendário Recebimentos: cash cannot be compensated (the program says
+    ' so); a cheque due today is compensated, marked so, and enters its deposit account's cash book
+    <Fact>
+    Public Sub RecebimentoCompensadoEntraNoLivroCaixa()
+        For Each r In {New String() {"913101", "DINHEIRO"}, New String() {"913102", "CHEQUE"}}
+            Ambiente.Consulta("INSERT INTO [Recebimentos] ([N Controle], [Loja], [Tipo Pagamento], [Data Vencimento], [Valor Total], [Taxa], [Valor Líquido], [Conta Depósito], [Nome Conta], [Data Caixa], [Nº Caixa], [Nº Fechamento], [Cartão], [Ticket], [Data/Hora Abertura], [Plano Contas 1], [Plano Contas 2], [Compensado]) " &
+                              "VALUES (" & r(0) & ", 1, '" & r(1) & "', CAST(GETDATE() AS date), 50, 0, 50, " & Conta & ", '" & NomeConta & "', CAST(GETDATE() AS date), 1, 7, 0, 0, GETDATE(), 'RECEITAS', 'VENDAS', 0)")
+        Next
+        Dim mensagens = Tela.Abre(Of FRM_Calendario_Recebimento)(
+            Sub()
+                Dim newFRM As New FRM_Calendario_Recebimento
+                newFRM.ShowDialog()
+            End Sub,
+            Sub(t)
+                CType(Tela.Membro(t, "btnFiltrar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                For Each controle In {913101, 913102}
+                    Dim grade = CType(Tela.Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                    For i = 0 To grade.DataRowCount - 1
+                        If CInt(grade.GetRowCellValue(i, "N Controle")) = controle Then grade.FocusedRowHandle = i
+                    Next
+                    Assert.Equal(controle, CInt(grade.GetRowCellValue(grade.FocusedRowHandle, "N Controle")))
+                    Tela.Clica(t, "btnMenuCompensar")
+                Next
+            End Sub)
+        Assert.Equal({"Este recebimento nao pode ser modificado !", "Compensar ?"}, mensagens.ToArray())
+        Dim compensados = Ambiente.Consulta("SELECT [Compensado] FROM [Recebimentos] WHERE [N Controle] IN (913101, 913102) ORDER BY [N Controle]")
+        Assert.Equal({False, True}, compensados.Rows.Cast(Of DataRow)().Select(Function(r) CBool(r(0))).ToArray())
+        Dim livro = Ambiente.Consulta("SELECT [Entrada] FROM [Livro Caixa] WHERE [Código Conta] = " & Conta & " AND [Entrada] = 50")
+        Assert.Equal(1, livro.Rows.Count)
+    End Sub
+
+    ' J-054-123 royalty bank slips (report 8, Taxa de Franquia ▸ Imprime Boleto): the slip for the
+    ' store's fees goes to CobreBemX, whose licence (the vendor's file for the bank account) cannot
+    ' be had, so the job ends with the program's own message and records no receivable
+    <Fact>
+    Public Sub BoletoDeRoyaltyRecusadoSemLicencaDoCobreBemX()
+        Licenca_Multilojas = True
+        Licenca_Multilojas_QTDE = 10
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Composição]) VALUES (993108, 'TESTE I31 PIZZA', 2, 20, 1, '2026-10-09', 0)")
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_RelatorioTaxaFranquia)(
+                Sub()
+                    Dim lista As New FRM_Relatorios
+                    lista.Show()
+                    Try
+                        Dim relatorios = CType(Tela.Membro(lista, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                        relatorios.FocusedRowHandle = Enumerable.Range(0, relatorios.DataRowCount).First(Function(i) relatorios.GetRowCellDisplayText(i, "Numero Relatorio") = "8")
+                        Tela.Clica(lista, "btnMenuOperacoesSeleciona")
+                    Finally
+                        lista.Close()
+                    End Try
+                End Sub,
+                Sub(t)
+                    Dim lojas = CType(Tela.Membro(t, "GridView5"), DevExpress.XtraGrid.Views.Grid.GridView)
+                    lojas.SetRowCellValue(Enumerable.Range(0, lojas.DataRowCount).Single(Function(i) lojas.GetRowCellDisplayText(i, "Código Loja") = "1"), "Marcar", True)
+                    CType(Tela.Membro(t, "txtDataInicio"), DevExpress.XtraEditors.DateEdit).DateTime = CDate("2026-10-09")
+                    CType(Tela.Membro(t, "txtDataFim"), DevExpress.XtraEditors.DateEdit).DateTime = CDate("2026-10-09")
+                    CType(Tela.Membro(t, "btFiltrar"), Control).GetType().GetMethod("PerformClick").Invoke(Tela.Membro(t, "btFiltrar"), Nothing)
+                    Assert.True(CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView).DataRowCount > 0)
+                    Tela.Clica(t, "btnMenuImprimeBoleto")
+                End Sub)
+            Assert.Equal({"Licença do CobreBemX inválida: C:\Ms\MisterChefNet\Boletos\12345678000190-341-175.conf", "Erro ao gerar boleto da loja LOJA 1"}, mensagens.ToArray())
+            Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Recebimentos] WHERE [Tipo Pagamento] = 'BOLETO' AND [Plano Contas 2] = 'ROYALT FRANQUIA'").Rows.Count)
+        Finally
+            Licenca_Multilojas = False
+        End Try
     End Sub
 
 End Class
