@@ -554,11 +554,12 @@ Public Class FRM_SPED_PIS_COFINS
             arquivo = Path.Combine(pasta, arquivoAuxiliar)
             '<Aqui o arquivo será gerado>
 
-            arquivoFinal = ComCLS.GetNomeArquivo(arquivo)
-
             Dim Sped = New ClasseSpedFiscalFiltros()
 
             tela.FrmEFD(arquivo, Sped, False)
+
+            ' the free name beside the file just written (before it, the name was the file's own)
+            arquivoFinal = ComCLS.GetNomeArquivo(arquivo)
 
 
             ' Success is judged only by the file existing after FrmEvento returns.

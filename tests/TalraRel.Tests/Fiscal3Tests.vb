@@ -1,0 +1,49 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The fiscal jobs of 054's part F not covered by FiscalTests and Fiscal2Tests: the SPED PIS/COFINS
+''' pre-file (report 86), behind the licence check, on rows the tests seed and remove.
+''' </summary>
+Public Class Fiscal3Tests
+    Implements IDisposable
+
+    Private ReadOnly estadoAntes As String
+
+    Public Sub New()
+        Tela.Retaguarda()
+        ' the licence's state, as a passed licence check leaves it
+        estadoAntes = Config.ConfigEstado
+        Config.ConfigEstado = "SP"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Config.ConfigEstado = estadoAntes
+        Tela.Fim()
+    End Sub
+
+    ' J-054-105: the SPED PIS/COFINS pre-file of February 2013 (report 86's screen) holds the
+    ' store's 0000 and the NF-e issued that month as its C100
+    <Fact>
+    Public Sub SpedPisCofinsDoMes()
+        Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [nf-e] = 1 AND [coo] = 93051")
+        Ambiente.Consulta("INSERT INTO [ECF Log] ([Nº Loja], [DATA MOVIMENTO], [Data/Hora Emissao], [nf-e], [coo], [Num_Serie_NF], [chave_nfe], [Cancelado], [codigo_cliente], [Total Documento], [Frete], [Seguro], [DESCONTO SUBTOTAL], [BCICMS], [ValorICMS], [ValorPIS], [ValorCOFINS]) " &
+                          "VALUES (1, '2013-02-15', '2013-02-15 11:00', 1, 93051, 1, '35130211222333000181550010000930511000930515', 'N', 93001, 40, 0, 0, 0, 40, 7.2, 0.66, 3.04)")
+        Dim texto As String = ""
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_SPED_PIS_COFINS)(Sub() FuncoesDados.TelaGeradorPreSpedPisCofins(False, False),
+                Sub(t)
+                    CType(Tela.Membro(t, "txtDataInicio"), DevExpress.XtraEditors.DateEdit).EditValue = #2/1/2013#
+                    CType(Tela.Membro(t, "txtDataFim"), DevExpress.XtraEditors.DateEdit).EditValue = #2/28/2013#
+                    Tela.Clica(t, "btnMenuGeraSPEDPrePisCofins")
+                    texto = If(CType(Tela.Membro(t, "txtSPED"), Control).Text, "")
+                End Sub)
+            Assert.True(texto.StartsWith("|0000|"), String.Join(" / ", mensagens))
+            Assert.Contains("|C100|1|0|93001|55|00|1|93051|35130211222333000181550010000930511000930515|15022013|15022013|40,00|", texto)
+        Finally
+            Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [nf-e] = 1 AND [coo] = 93051")
+        End Try
+    End Sub
+
+End Class
