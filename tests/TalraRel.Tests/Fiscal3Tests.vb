@@ -46,4 +46,39 @@ Public Class Fiscal3Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The message boxes a screen shows that opens, works and closes itself within its Load (so
+    ''' Tela.Abre never finds it shown): each is answered with its first button and its text kept.
+    ''' </summary>
+    Private Shared Function Mensagens(ByVal abrir As Action) As List(Of String)
+        Dim textos As New List(Of String)
+        Dim caixas As New Timer With {.Interval = 150}
+        AddHandler caixas.Tick, Sub()
+                                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                        textos.Add(CStr(Tela.Membro(f, "msgbox_text")))
+                                        CType(Tela.Membro(f, "buttons"), Button())(0).PerformClick()
+                                    Next
+                                End Sub
+        caixas.Start()
+        Try
+            abrir()
+        Finally
+            caixas.Dispose()
+        End Try
+        Return textos
+    End Function
+
+    ' J-054-107: Manutenção > Atualizar Lei De Olho No Imposto asks the vendor's FTP site for the
+    ' table's versions; here the site is not reachable: the screen says why and closes, and the
+    ' table is left as it was
+    <Fact>
+    Public Sub OlhoNoImpostoSemSiteDizPorque()
+        Dim antes = Ambiente.Consulta("SELECT COUNT(*) FROM [OlhoNoImpostoNova]").Rows(0)(0)
+        Dim textos = Mensagens(Sub() FuncoesDados.TelaAtualizaLeiOlhoNoImposto())
+        Assert.Single(textos)
+        Assert.Contains("could not be resolved", textos(0))
+        Assert.Equal(antes, Ambiente.Consulta("SELECT COUNT(*) FROM [OlhoNoImpostoNova]").Rows(0)(0))
+        Assert.Empty(Application.OpenForms.OfType(Of FRM_Importacao_OlhoNoImposto)())
+    End Sub
+
 End Class
