@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Data
 Imports System.Windows.Forms
 Imports Xunit
 
@@ -79,6 +80,46 @@ Public Class Fiscal3Tests
         Assert.Contains("could not be resolved", textos(0))
         Assert.Equal(antes, Ambiente.Consulta("SELECT COUNT(*) FROM [OlhoNoImpostoNova]").Rows(0)(0))
         Assert.Empty(Application.OpenForms.OfType(Of FRM_Importacao_OlhoNoImposto)())
+    End Sub
+
+    ' J-054-96: TEF ADM of a sales screen with a DLL TEF (SiTef) chosen in the settings, as the
+    ' counter's item hands it on: the operator's password is taken, and BellaTo finds no SiTef
+    ' client library on this machine: it refuses the session without a box
+    <Fact>
+    Public Sub TefAdmSemBibliotecaRecusado()
+        Dim tefAntes = Config.ConfiguracaoTefDll
+        Dim bandeirasAntes = Config.DtBandeirasCartao
+        Dim senha = Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 1").Rows(0)(0)
+        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & ComSEG.CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
+        Config.ConfiguracaoTefDll = New ClassesMisterChefNet.ConfiguracoesTefDll With {.NomeTef = "SiTef", .Servidor = "localhost", .CodigoLoja = "00000000", .NumeroTerminal = "SE000001", .Porta = "4096", .Protocolo = "", .Estabelecimento = ""}
+        Config.DtBandeirasCartao = New DataTable
+        Dim venda = Guid.NewGuid()
+        Dim digitar As New Queue(Of String)({"1", "4321"})
+        Dim senhas As New Timer With {.Interval = 200}
+        AddHandler senhas.Tick, Sub()
+                                    For Each f In Application.OpenForms.OfType(Of FRM_Senha)().Where(Function(x) x.Visible).ToList()
+                                        If digitar.Count = 0 Then Return
+                                        Dim teclado = CType(Tela.Membro(f, "ControleTeclado1"), TecladoTouch.ControleTeclado)
+                                        CType(Tela.Membro(teclado, "txtDisplay"), TextBox).Text = digitar.Dequeue()
+                                        GetType(TecladoTouch.ControleTeclado).GetMethod("btEnter", Tela.Flags).Invoke(teclado, Nothing)
+                                    Next
+                                End Sub
+        Dim feito As Boolean = True
+        Dim textos As List(Of String)
+        Try
+            senhas.Start()
+            Using tela As New Form
+                textos = Mensagens(Sub() feito = FuncoesDados.ProcessarTefViaDll(venda, tela))
+            End Using
+        Finally
+            senhas.Dispose()
+            Config.ConfiguracaoTefDll = tefAntes
+            Config.DtBandeirasCartao = bandeirasAntes
+            Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = " & If(IsDBNull(senha), "NULL", "'" & CStr(senha).Replace("'", "''") & "'") & " WHERE [Código Funcionário] = 1")
+        End Try
+        Assert.Equal(0, digitar.Count)
+        Assert.False(feito)
+        Assert.Empty(textos)
     End Sub
 
 End Class
