@@ -122,4 +122,31 @@ Public Class Fiscal3Tests
         Assert.Empty(textos)
     End Sub
 
+    ' J-054-97/98: Leitura X from the counter sales screen's fiscal menu (its item hands on to
+    ' RelatorioLeituraX) with a Bematech ECF: asked and confirmed, the X reading first checks the
+    ' ECF's serial against the licence file, which is absent here: the program refuses with its
+    ' own messages and nothing reaches the printer
+    <Fact>
+    Public Sub LeituraXChecaLicencaENaoImprime()
+        Dim modelo = Config.Config_Perifericos_Modelo_ECF, serie = Config.Config_Perifericos_Serie_ECF
+        Config.Config_Perifericos_Modelo_ECF = "BEMATECH MP4200"
+        Config.Config_Perifericos_Serie_ECF = "BE091010100011234567"
+        ComCLS.UsandoECF = True
+        Dim antes = If(File.Exists("BemaFI32.txt"), File.ReadAllText("BemaFI32.txt"), "")
+        Dim textos As List(Of String)
+        Try
+            Using entrada As New TextBox
+                textos = Mensagens(Sub() FuncoesDados.RelatorioLeituraX(entrada))
+            End Using
+        Finally
+            ComCLS.UsandoECF = False
+            Config.Config_Perifericos_Modelo_ECF = modelo
+            Config.Config_Perifericos_Serie_ECF = serie
+        End Try
+        Assert.Equal("Emitir a leitura x ?", textos.First())
+        Assert.Contains(textos, Function(m) m.Contains("Arquivo de licença não encontrado"))
+        Assert.Equal("Erro ao imprimir leitura x !", textos.Last())
+        Assert.Equal(antes, If(File.Exists("BemaFI32.txt"), File.ReadAllText("BemaFI32.txt"), ""))
+    End Sub
+
 End Class
