@@ -431,9 +431,10 @@ const char *ConsultarStatusOperacional(int sessao, const char *codigo)
     if (emitido && strchr(emitido, '|')) snprintf(ultimo, sizeof ultimo, "CFe%.*s", (int)strcspn(emitido, "|"), emitido);
     const char *desde = ativacao && strrchr(ativacao, '|') ? strrchr(ativacao, '|') + 1 : agora("%Y%m%d");
     snprintf(c[6], sizeof c[6], "%s", desde);
+    /* the last contact with SEFAZ: the last CF-e sent, else now (the device is connected) */
     fim(sessao, "%d|10000|Resposta com Sucesso.|0000||%s|%s|%s||%s|%s|%s|%s|CONECTADO|ALTO|2 GBytes|%s|%s|01.00.00|0.07|%s|%s|%s|%s|%s|%s|%d%s|%s",
         sessao, SERIE, c[0][0] ? c[0] : "DHCP", c[1], c[2], c[3], c[4], c[5], *ultimo ? "1 MBytes" : "0 MBytes",
-        agora("%Y%m%d%H%M%S"), ultimo, ultimo, ultimo, quando, quando, c[6], atoi(c[6]) / 10000 + 5, c[6] + 4,
+        agora("%Y%m%d%H%M%S"), ultimo, ultimo, ultimo, quando, *quando ? quando : agora("%Y%m%d%H%M%S"), c[6], atoi(c[6]) / 10000 + 5, c[6] + 4,
         bloqueio && *bloqueio ? bloqueio : "0");
     free(rede); free(emitido); free(ativacao); free(bloqueio);
     return resposta;

@@ -149,4 +149,30 @@ Public Class Fiscal3Tests
         Assert.Equal(antes, If(File.Exists("BemaFI32.txt"), File.ReadAllText("BemaFI32.txt"), ""))
     End Sub
 
+    ' J-054-99: the SAT check the sales screen selector makes before a sale in SAT mode: the SAT
+    ' (the device stand-in, activated as its installation leaves it) answers its operational
+    ' status, unblocked, and its serial number becomes the register's fiscal device serial
+    <Fact>
+    Public Sub ChecagemSatTomaNumeroDeSerie()
+        Dim satAntes = Config.ConfiguracoesSat, serieAntes = Config.Config_Perifericos_Serie_ECF
+        Dim sat As New ElroTor.ConfiguracaoSat With {.CodigoAtivacao = "12345678", .StringConexao = Config.ConexaoDados, .CaminhoBackupExtratos = "SAT/Backup/", .CaminhoRetorno = "SAT/Retorno/", .VersaoLayout = "0.07"}
+        sat.Modelo.NomeDLL = "C:\SAT\SAT.dll"
+        Call New ElroTor.SatGenerico(sat.Modelo.NomeDLL).AtivarSAT(New ElroTor.Ativacao With {.NumeroSessao = "999999", .CodigoAtivacao = sat.CodigoAtivacao, .CnpjContribuinte = "11222333000181", .SubComando = 1, .UF = 35})
+        Config.ConfiguracoesSat = sat
+        Config.Config_Perifericos_Serie_ECF = ""
+        Dim serie As String = ""
+        Dim textos As List(Of String)
+        Try
+            Using seletor As New FRM_Seletor_Tela_Vendas
+                textos = Mensagens(Sub() GetType(FRM_Seletor_Tela_Vendas).GetMethod("ChecarSAT", Tela.Flags).Invoke(seletor, Nothing))
+            End Using
+            serie = Config.Config_Perifericos_Serie_ECF
+        Finally
+            Config.ConfiguracoesSat = satAntes
+            Config.Config_Perifericos_Serie_ECF = serieAntes
+        End Try
+        Assert.Empty(textos)
+        Assert.Equal("900000001", serie)
+    End Sub
+
 End Class
