@@ -175,4 +175,64 @@ Public Class Fiscal3Tests
         Assert.Equal("900000001", serie)
     End Sub
 
+    ' J-054-102: Lançar Nota Manual of the counter sales screen at the till (PDV with NFC-e, on
+    ' register 30 opened today): with the operator's password the counter closes for the manual
+    ' note block, and the selector's reopening (FrmVendaBalcao with lancamentoManual) opens the
+    ' counter for manual notes, its title saying so (the ECF's alert line stays hidden with NFC-e)
+    <Fact>
+    Public Sub LancarNotaManualAbreBalcaoEmModoManual()
+        Const Caixa As String = "30"
+        Dim senha = Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 1").Rows(0)(0)
+        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & ComSEG.CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
+        Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = " & Caixa)
+        Config.Licenca_NFCe = True
+        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Licenca_Office = True
+        Licenca_TerminalServer = "0"
+        Config.CaixaNumero = Caixa
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 50, 'ADMINISTRADOR', 1, " & Caixa & ", '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Dim digitar As New Queue(Of String)({"1", "4321"})
+        Dim senhas As New Timer With {.Interval = 200}
+        AddHandler senhas.Tick, Sub()
+                                    For Each f In Application.OpenForms.OfType(Of FRM_Senha)().Where(Function(x) x.Visible).ToList()
+                                        If digitar.Count = 0 Then Return
+                                        Dim teclado = CType(Tela.Membro(f, "ControleTeclado1"), TecladoTouch.ControleTeclado)
+                                        CType(Tela.Membro(teclado, "txtDisplay"), TextBox).Text = digitar.Dequeue()
+                                        GetType(TecladoTouch.ControleTeclado).GetMethod("btEnter", Tela.Flags).Invoke(teclado, Nothing)
+                                    Next
+                                End Sub
+        Dim pedida As String = "", titulo As String = ""
+        Try
+            senhas.Start()
+            ComCLS.FrmVenda = "Balcão"
+            Dim mensagens = Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
+                Sub(t)
+                    Try
+                        Tela.Clica(t, "btnMenuLancarNotaManual")
+                        pedida = ComCLS.FrmVenda
+                    Finally
+                        t.GetType().GetField("AllowClose", Tela.Flags).SetValue(t, True)
+                    End Try
+                End Sub)
+            Assert.True(pedida = "LancamentoManual", pedida & ": " & String.Join(" / ", mensagens))
+            mensagens = Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False, Nothing, True),
+                Sub(t)
+                    titulo = t.Text
+                    t.GetType().GetField("AllowClose", Tela.Flags).SetValue(t, True)
+                End Sub)
+            Assert.True(titulo.StartsWith("***Lançamento Manual***"), titulo & ": " & String.Join(" / ", mensagens))
+        Finally
+            senhas.Dispose()
+            ComCLS.FrmVenda = Nothing
+            Config.Licenca_NFCe = False
+            Config.CaixaNumero = "1"
+            Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"})
+            Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = " & Caixa)
+            Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = " & If(IsDBNull(senha), "NULL", "'" & CStr(senha).Replace("'", "''") & "'") & " WHERE [Código Funcionário] = 1")
+        End Try
+    End Sub
+
 End Class
