@@ -5,7 +5,9 @@ Imports Xunit
 
 ''' <summary>
 ''' The fiscal jobs of 054's part F not covered by FiscalTests and Fiscal2Tests: the SPED PIS/COFINS
-''' pre-file (report 86), behind the licence check, on rows the tests seed and remove.
+''' pre-file (report 86), the De Olho no Imposto update, TEF ADM, the Leitura X of the sales
+''' screen's fiscal menu, the SAT check and the manual note entry, behind the licence check, on
+''' rows the tests seed and remove.
 ''' </summary>
 Public Class Fiscal3Tests
     Implements IDisposable
@@ -45,6 +47,19 @@ Public Class Fiscal3Tests
         Finally
             Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [nf-e] = 1 AND [coo] = 93051")
         End Try
+    End Sub
+
+    ' the pre-file's period with its start after its end: the screen says so and writes nothing
+    <Fact>
+    Public Sub SpedPisCofinsPeriodoInvertidoRecusado()
+        Dim mensagens = Tela.Abre(Of FRM_SPED_PIS_COFINS)(Sub() FuncoesDados.TelaGeradorPreSpedPisCofins(False, False),
+            Sub(t)
+                CType(Tela.Membro(t, "txtDataInicio"), DevExpress.XtraEditors.DateEdit).EditValue = #3/1/2013#
+                CType(Tela.Membro(t, "txtDataFim"), DevExpress.XtraEditors.DateEdit).EditValue = #2/28/2013#
+                Tela.Clica(t, "btnMenuGeraSPEDPrePisCofins")
+            End Sub)
+        Assert.Equal({"Data início é maior do que a data fim."}, mensagens)
+        Assert.False(Directory.Exists("C:/Ms/MisterChefNet/SPED") AndAlso Directory.GetFiles("C:/Ms/MisterChefNet/SPED", "SPED_PREPISCOFINS_LOJA1_01032013_*").Any())
     End Sub
 
     ''' <summary>
