@@ -19,8 +19,9 @@ Public Class ComposicaoTests
             Dim mensagens = Ambiente.FechandoMensagens(Sub() vendeu = cls.VerificaVendaComposicao(Config.ConexaoDados, Config.ConexaoDados, "620", "2", "7", "NOITE", "14/12/2026", "1", False, False, True, guidVenda))
             Assert.True(mensagens.Count = 0, String.Join(";", mensagens))
             Assert.True(vendeu)
-            ' two burgers sold: each component as a composition row of the sale, quantity multiplied
-            Dim linhas As DataTable = Ambiente.Consulta("SELECT * FROM [Produto] WHERE [GuidVenda] = '" & guidVenda & "' ORDER BY [Código Produto]")
+            ' two burgers sold at the till (TbProduto False, as the register closing expands them): each
+            ' component as a composition row of the till's own sales, quantity multiplied
+            Dim linhas As DataTable = Ambiente.Consulta("SELECT * FROM [Produto Local] WHERE [GuidVenda] = '" & guidVenda & "' ORDER BY [Código Produto]")
             Assert.Equal(2, linhas.Rows.Count)
             Assert.Equal("PAO DE HAMBURGUER", linhas.Rows(0)("Nome Produto"))
             Assert.Equal(2D, CDec(linhas.Rows(0)("Quantidade")))
@@ -30,7 +31,7 @@ Public Class ComposicaoTests
             Assert.Equal(7, CInt(linhas.Rows(1)("Contador Inteiros")))
             Assert.Equal(New Date(2026, 12, 14), linhas.Rows(1)("Data Caixa"))
         Finally
-            Ambiente.Consulta("DELETE FROM [Produto] WHERE [GuidVenda] = '" & guidVenda & "'; DELETE FROM [Estoque] WHERE [Código Produto] IN (620, 621, 622); DELETE FROM [Composições] WHERE [Código Composto] = 620")
+            Ambiente.Consulta("DELETE FROM [Produto Local] WHERE [GuidVenda] = '" & guidVenda & "'; DELETE FROM [Estoque] WHERE [Código Produto] IN (620, 621, 622); DELETE FROM [Composições] WHERE [Código Composto] = 620")
         End Try
     End Sub
 
