@@ -133,15 +133,15 @@ CREATE PROCEDURE [Mapa_Entrega_Pedidos]
 @Loja int = NULL,
 @Codigo_Cliente int = 0
 AS
--- the delivery orders still open in [Movimentação], one row per order with its customer, for
--- one customer when @Codigo_Cliente is not 0 (the delivery map's list)
+-- the delivery orders waiting in [Movimentação] under the delivery table -8888, one row per order
+-- with its customer, for one customer when @Codigo_Cliente is not 0 (the delivery map's list)
 SELECT M.[Nº Cupom Entrega], MAX(ISNULL(C.[Telefone], M.[telefone])) AS [Telefone], MAX(ISNULL(C.[Nome Cliente], M.[Nome Cliente])) AS [Nome Cliente],
 MAX(C.[Endereço]) AS [Endereço], MIN(ISNULL(M.[Data Entrega], M.[Data/Hora])) AS [Data Entrega],
 DATEDIFF(minute, MIN(ISNULL(M.[Data Entrega], M.[Data/Hora])), GETDATE()) AS [Minutos], MAX(M.[Horário Saída]) AS [Horário Saída],
 MAX(M.[Horario Previsto]) AS [Previsao], MAX(M.[Nome Funcionário]) AS [Nome Funcionário], MAX(M.[Código Cliente]) AS [Código Cliente],
 MAX(CAST(ISNULL(M.[Retirada Balcão], 0) AS int)) AS [Retirada Balcão]
 FROM [Movimentação] M LEFT JOIN [Clientes] C ON C.[Código Cliente] = M.[Código Cliente] AND C.[Loja] = @Loja
-WHERE M.[Nº Cupom Entrega] IS NOT NULL AND ISNULL(M.[Encerrado], 0) = 0 AND ISNULL(M.[loja], @Loja) = @Loja
+WHERE M.[Nº Cupom Entrega] IS NOT NULL AND M.[Mesa] = -8888 AND ISNULL(M.[loja], @Loja) = @Loja
 AND (ISNULL(@Codigo_Cliente, 0) = 0 OR M.[Código Cliente] = @Codigo_Cliente)
 GROUP BY M.[Nº Cupom Entrega]
 ORDER BY M.[Nº Cupom Entrega]
@@ -149,9 +149,9 @@ GO
 CREATE PROCEDURE [Mapa_Entrega_Produtos]
 @Pedido int = NULL
 AS
--- the items of one open delivery order (the delivery map's product list)
+-- the items of one waiting delivery order (the delivery map's product list)
 SELECT [Código Produto], [Nome Produto], [Quantidade], ([Quantidade] * [Preço]) AS [Valor Total], [Observação], [Contador Inteiros]
-FROM [Movimentação] WHERE [Nº Cupom Entrega] = @Pedido AND ISNULL([Encerrado], 0) = 0 AND ISNULL([ItemCancelado], 0) = 0
+FROM [Movimentação] WHERE [Nº Cupom Entrega] = @Pedido AND [Mesa] = -8888 AND ISNULL([ItemCancelado], 0) = 0
 ORDER BY [Contador Inteiros]
 GO
 CREATE PROCEDURE [Seleciona_Infos_Local_Impressao_Recebidos]

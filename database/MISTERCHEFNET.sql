@@ -15381,10 +15381,11 @@ CREATE PROCEDURE [Seleciona_Pedido_Entrega]
 @Loja int = NULL,
 @Nº_Cupom_Entrega int = NULL
 AS
--- a customer's delivery order (its coupon) on the delivery table, with when it left and its receipt
-SELECT TOP 1 [Horário Saída], [COO], [CodigoExterno], [Retirada Balcão], [Loja Destino Pedido], [Nº Cupom Entrega], [Código Cliente], [MESA]
-FROM [Movimentação]
-WHERE (@Mesa IS NULL OR [MESA] = @Mesa) AND [Código Cliente] = @Código_Cliente AND [loja] = @Loja AND [Nº Cupom Entrega] = @Nº_Cupom_Entrega
+-- a customer's delivery order (its coupon) on the delivery table, with when it left, its driver,
+-- payment and receipt; order 0: the customer's order (or items on hold) waiting on that table
+SELECT TOP 1 * FROM [Movimentação]
+WHERE (@Mesa IS NULL OR [MESA] = @Mesa) AND [Código Cliente] = @Código_Cliente AND ISNULL([loja], @Loja) = @Loja
+AND (ISNULL(@Nº_Cupom_Entrega, 0) = 0 OR [Nº Cupom Entrega] = @Nº_Cupom_Entrega)
 ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [Select_Estoque_Cupom_Cancelado]
