@@ -1,0 +1,85 @@
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' Delivery (J-054-79..82): a waiting delivery order of a seeded customer dispatched with a seeded
+''' driver from the delivery screen.
+''' </summary>
+Public Class Entrega2Tests
+    Implements IDisposable
+
+    Public Sub New()
+        Tela.Retaguarda()
+        Limpa()
+        ' a customer of store 1 and a driver allowed on the sales screens
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Telefone], [Nome Cliente], [Endereço], [Numero], [Bairro], [Taxa Entrega]) VALUES (99902, 1, '1133339902', 'TESTE SAIDA', 'RUA TESTE', 20, 'TESTE BAIRRO', 3)")
+        Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Loja], [Nome Funcionário], [Habilitado]) VALUES (99902, 1, 'MOTOQUEIRO SAIDA', 1)")
+        Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Incluir], [Gravar], [Modulo], [Tela]) VALUES (99902, 1, 1, 1, 'VENDAS', 'VENDAS')")
+        ' the delivery fee product (997) the screen asks for
+        Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 997 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (997, 'TESTE TAXA SAIDA', 1, 1, 'F', 'UN')")
+        ' its order, closed and waiting under the delivery table
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Nº Cupom Entrega], [Código Cliente], [loja], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Data/Hora], [Data Entrega], [Encerrado], [Situação], [Taxa Entrega]) VALUES " &
+                          "(-8888, 99902, 99902, 1, 601, 'PIZZA MUSSARELA', 1, 25, 1, GETDATE(), GETDATE(), 1, 'ENTREGA FECHADA', 3)")
+        ' the operator's session on this terminal, as the start leaves it
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        ' and the open register
+        Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE SAIDA', '1', 292)")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Tela.Fim()
+        ComCLS.FrmVenda = Nothing
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Código Cliente] = 99902; DELETE FROM [Funcionários] WHERE [Código Funcionário] = 99902; DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 99902; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 292; DELETE FROM [Estoque] WHERE [Nome Produto] = 'TESTE TAXA SAIDA'; DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = 99902 OR [Código Cliente] = 99902")
+    End Sub
+
+    ' the prompt's Enter, as the operator presses it on the delivery screen
+    Private Shared Sub Digita(ByVal t As FRM_Vendas_Entrega, ByVal texto As String)
+        If texto IsNot Nothing Then CType(Tela.Membro(t, "txtInputDado"), Control).Text = texto
+        t.AnalisaEnter(False)
+        Application.DoEvents()
+    End Sub
+
+    ' J-054-79: F5 on the customer's phone finds the waiting order and asks for its driver; the
+    ' driver's code sends the order out with him
+    <Fact>
+    Public Sub SaidaDoEntregador()
+        ComCLS.FrmVenda = "Entrega"
+        Dim prompt As String = ""
+        ' the receipt's customer box asked at dispatch: the default consumer
+        Dim consumidor As New Timer With {.Interval = 300}
+        AddHandler consumidor.Tick, Sub()
+                                        For Each c In Application.OpenForms.OfType(Of FRM_Cadastro_Cliente_ECFNFD)().Where(Function(f) f.Visible).ToList()
+                                            Tela.Clica(c, "btnMenu_Consumidor_Padrao")
+                                        Next
+                                    End Sub
+        consumidor.Start()
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Entrega)(Sub() FuncoesDados.FrmVendaEntrega(Nothing, False),
+            Sub(t)
+                Try
+                    Dim ate = Date.Now.AddSeconds(20)
+                    While CType(Tela.Membro(t, "lblOperacoes"), Control).Text <> "Telefone" AndAlso Date.Now < ate
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(50)
+                    End While
+                    CType(Tela.Membro(t, "txtInputDado"), Control).Text = "1133339902"
+                    t.AnalisaF5(False)
+                    Application.DoEvents()
+                    prompt = CType(Tela.Membro(t, "lblOperacoes"), Control).Text
+                    Digita(t, "99902")
+                Finally
+                    t.GetType().GetField("AllowClose", Tela.Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        consumidor.Dispose()
+        Assert.True(prompt = "Entregador", prompt & ": " & String.Join(" / ", mensagens))
+        Dim saiu = Ambiente.Consulta("SELECT [Nome Funcionário], [Horário Saída] FROM [Movimentação] WHERE [Nº Cupom Entrega] = 99902").Rows(0)
+        Assert.True(Not IsDBNull(saiu("Horário Saída")), String.Join(" / ", mensagens))
+        Assert.False(IsDBNull(saiu("Nome Funcionário")))
+    End Sub
+
+End Class
