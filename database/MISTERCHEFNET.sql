@@ -8197,6 +8197,8 @@ AS
 -- one receipt of the register's closing: its gross and net (after the card fee @Taxa, a percentage) amounts and due date
 INSERT INTO [Recebimentos] ([Loja], [Data Caixa], [Nº Caixa], [Nº Fechamento], [Data Operacao], [Operador], [Tipo Pagamento], [Lote], [Valor Total], [Conta Depósito], [Data Vencimento], [Valor Líquido], [Taxa], [Compensado], [Cartão], [Ticket], [Data/Hora Abertura], [Período], [Plano Contas 1], [Plano Contas 2], [N Controle], [NumeroDocumentoDebitoAutomatico])
 VALUES (@Loja, @Data_Caixa, @Nº_Caixa, @Nº_Fechamento, GETDATE(), @Operador, @Tipo_Pagamento, @Lote, @Valor, @ContaDeposito, @Vencimento, @ValorLiquido, @Taxa, @Compensado, @Cartao, @Ticket, @DataHoraAbertura, @Período, @Plano1, @Plano2, @Controle, @NumeroDocumentoDebitoAutomatico)
+-- and the closing's payment line (@Controle) it comes from is reconciled
+UPDATE [Conciliação de Caixa] SET [Conciliado] = 1 WHERE [Controle] = @Controle
 GO
 CREATE PROCEDURE [Conciliacao_Pendentes_Carrega_Grade]
 @Loja int = NULL

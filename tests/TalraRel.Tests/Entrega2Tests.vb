@@ -83,3 +83,59 @@ Public Class Entrega2Tests
     End Sub
 
 End Class
+
+''' <summary>
+''' Cashier (J-054-86..95): the register's reconciliation, from its pending list.
+''' </summary>
+Public Class Entrega2CaixaTests
+    Implements IDisposable
+
+    Public Sub New()
+        Tela.Retaguarda()
+        Limpa()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Tela.Fim()
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Nº Fechamento] = 92930; DELETE FROM [Recebimentos] WHERE [Nº Fechamento] = 92930")
+    End Sub
+
+    ' J-054-93: Financeiro ▸ Conciliação de Caixa lists the closing still to reconcile; Enter on it
+    ' opens its payments, and closing them reconciles it
+    <Fact>
+    Public Sub ConciliacaoDoFechamentoPendente()
+        Ambiente.Consulta("INSERT INTO [Conciliação de Caixa] ([Data/Hora Abertura], [Loja], [Período], [Operador Abertura], [Operador Fechamento], [Data/Hora Fechamento], [Nº Fechamento], [Nº Caixa], [Valor Banco Dados], [Valor Apurado], [Valor Apurado Original], [Conciliado], [Tipo Pagamento], [Código Conta], [Credor], [Plano Contas 1], [Plano Contas 2], [Data Vencimento]) VALUES " &
+                          "(DATEADD(hour, -8, GETDATE()), 1, '1', 'TESTE CONCILIA', 'TESTE CONCILIA', DATEADD(hour, -1, GETDATE()), 92930, 293, 50, 50, 50, 0, 'DINHEIRO', 1, 'TESTE CREDOR', 'RECEITAS', 'VENDAS', GETDATE())")
+        Dim listado As Boolean = False
+        Dim conciliacao As New Timer With {.Interval = 300}
+        AddHandler conciliacao.Tick, Sub()
+                                         For Each c In Application.OpenForms.OfType(Of FRM_Conciliacao_Caixa)().Where(Function(f) f.Visible).ToList()
+                                             conciliacao.Stop()
+                                             Tela.Clica(c, "btnMenuFecha")
+                                             If c.Visible Then c.Close()
+                                         Next
+                                     End Sub
+        conciliacao.Start()
+        Dim mensagens = Tela.Abre(Of FRM_Conciliacoes_Pendentes)(Sub() CType(New FRM_Conciliacoes_Pendentes, Form).ShowDialog(),
+            Sub(t)
+                Dim pendentes = CType(Tela.Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Dim linha = Enumerable.Range(0, pendentes.DataRowCount).Single(Function(i) Convert.ToString(pendentes.GetRowCellValue(i, "Nº Fechamento")) = "92930")
+                listado = True
+                pendentes.FocusedRowHandle = linha
+                GetType(FRM_Conciliacoes_Pendentes).GetMethod("SelecionaArquivo", Tela.Flags).Invoke(t, Nothing)
+            End Sub)
+        conciliacao.Dispose()
+        Assert.True(listado)
+        Dim conciliado = Ambiente.Consulta("SELECT [Conciliado] FROM [Conciliação de Caixa] WHERE [Nº Fechamento] = 92930").Rows(0)
+        Assert.True(CBool(conciliado("Conciliado")), String.Join(" / ", mensagens))
+        ' the cash found goes to the receipts of that closing
+        Dim recebido = Ambiente.Consulta("SELECT [Tipo Pagamento], [Valor Total] FROM [Recebimentos] WHERE [Nº Fechamento] = 92930").Rows.Cast(Of DataRow).Single()
+        Assert.Equal("DINHEIRO", CStr(recebido("Tipo Pagamento")))
+        Assert.Equal(50D, CDec(recebido("Valor Total")))
+    End Sub
+
+End Class
