@@ -92,16 +92,64 @@ Public Class Entrega2CaixaTests
 
     Public Sub New()
         Tela.Retaguarda()
+        Config.CaixaNumero = "294"
+        Config.ConfigUsuarioNomeProvisorio = "TESTE RETIRADA"
         Limpa()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Limpa()
         Tela.Fim()
+        Config.CaixaNumero = "1"
+        Config.ConfigUsuarioNomeProvisorio = "ADMINISTRADOR"
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Nº Fechamento] = 92930; DELETE FROM [Recebimentos] WHERE [Nº Fechamento] = 92930")
+        Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Nº Fechamento] = 92930; DELETE FROM [Recebimentos] WHERE [Nº Fechamento] = 92930 OR [Nº Caixa] = 294 OR [Operador] = 'TESTE RETIRADA'; DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 294; DELETE FROM [Sangrias Local] WHERE [Nº Caixa] = 294")
+    End Sub
+
+    ' the withdrawal screen (Caixa ▸ Retirada, past its password) with a value typed for cash and
+    ' Continua pressed; its reason box answered
+    Private Shared Function Retirada(ByVal valor As Decimal) As List(Of String)
+        Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE RETIRADA', '1', 294)")
+        Dim motivo As New Timer With {.Interval = 300}
+        AddHandler motivo.Tick, Sub()
+                                    For Each m In Application.OpenForms.OfType(Of FRM_Motivo_Padrao)().Where(Function(f) f.Visible).ToList()
+                                        CType(Tela.Membro(m, "txtMotivo"), Control).Text = "TESTE RETIRADA"
+                                        GetType(FRM_Motivo_Padrao).GetMethod("EnterInput", Tela.Flags).Invoke(m, Nothing)
+                                    Next
+                                End Sub
+        motivo.Start()
+        Try
+            Return Tela.Abre(Of FRM_Retirada_Caixa)(Sub() CType(New FRM_Retirada_Caixa, Form).ShowDialog(),
+                Sub(t)
+                    Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                    Dim dinheiro = Enumerable.Range(0, grade.DataRowCount).Single(Function(i) grade.GetRowCellDisplayText(i, "Tipo Pagamento") = "DINHEIRO")
+                    grade.SetRowCellValue(dinheiro, "Valor", valor)
+                    grade.UpdateCurrentRow()
+                    Tela.Membro(t, "btnContinua").PerformClick()
+                End Sub)
+        Finally
+            motivo.Dispose()
+        End Try
+    End Function
+
+    ' J-054-86: a withdrawal in cash, within what the register holds, is recorded against the register
+    <Fact>
+    Public Sub RetiradaDentroDoSaldo()
+        Dim mensagens = Retirada(30D)
+        Assert.Contains(mensagens, Function(m) m.StartsWith("Operação realizada"))
+        Dim linha = Ambiente.Consulta("SELECT [Tipo Pagamento], [Valor] FROM [Sangrias Local] WHERE [Nº Caixa] = 294").Rows.Cast(Of DataRow).Single()
+        Assert.Equal("DINHEIRO", CStr(linha("Tipo Pagamento")))
+        Assert.Equal(30D, CDec(linha("Valor")))
+    End Sub
+
+    ' more than the register holds in cash (its float of 100) is refused and nothing is taken
+    <Fact>
+    Public Sub RetiradaAcimaDoSaldoRecusada()
+        Dim mensagens = Retirada(130D)
+        Assert.Contains(mensagens, Function(m) m.StartsWith("Valor em (dinheiro) não disponível no caixa"))
+        Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Sangrias Local] WHERE [Nº Caixa] = 294").Rows.Count)
     End Sub
 
     ' J-054-93: Financeiro ▸ Conciliação de Caixa lists the closing still to reconcile; Enter on it
