@@ -1,3 +1,4 @@
+Imports System.Runtime.Serialization
 Imports System.Windows.Forms
 Imports Xunit
 
@@ -105,7 +106,7 @@ Public Class Entrega2CaixaTests
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Nº Fechamento] = 92930; DELETE FROM [Recebimentos] WHERE [Nº Fechamento] = 92930 OR [Nº Caixa] = 294 OR [Operador] = 'TESTE RETIRADA'; DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 294; DELETE FROM [Sangrias Local] WHERE [Nº Caixa] = 294")
+        Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Nº Fechamento] = 92930; DELETE FROM [Recebimentos] WHERE [Nº Fechamento] = 92930 OR [Nº Caixa] = 294 OR [Operador] = 'TESTE RETIRADA'; DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 294; DELETE FROM [Sangrias Local] WHERE [Nº Caixa] = 294; DELETE FROM [Caixa XML Enviado] WHERE [Loja] = 929")
     End Sub
 
     ' the withdrawal screen (Caixa ▸ Retirada, past its password) with a value typed for cash and
@@ -184,6 +185,52 @@ Public Class Entrega2CaixaTests
         Dim recebido = Ambiente.Consulta("SELECT [Tipo Pagamento], [Valor Total] FROM [Recebimentos] WHERE [Nº Fechamento] = 92930").Rows.Cast(Of DataRow).Single()
         Assert.Equal("DINHEIRO", CStr(recebido("Tipo Pagamento")))
         Assert.Equal(50D, CDec(recebido("Valor Total")))
+    End Sub
+
+    ' J-054-95: Manutenção ▸ Reenvio de Arquivo XML, from a past day typed in its box, forgets the
+    ' store's registers sent from that day on (sent again at the next opening), not those before
+    <Fact>
+    Public Sub ReenvioXmlAPartirDoDia()
+        Dim principal = CType(FormatterServices.GetUninitializedObject(GetType(FRM_Abertura_Principal)), FRM_Abertura_Principal)
+        GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(principal, Nothing)
+        GetType(FRM_Abertura_Principal).GetProperty("menu1", Tela.Flags).SetValue(principal, New MenuPAF.TaldaviaMenuFiscal)
+        GetType(FRM_Abertura_Principal).GetMethod("InitializeComponent", Tela.Flags).Invoke(principal, Nothing)
+        principal.Show()
+        GetType(FRM_Abertura_Principal).GetMethod("FRM_Abertura_Principal_Load", Tela.Flags).Invoke(principal, {principal, EventArgs.Empty})
+        ' a store of its own, whose registers were sent on two days
+        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "929"
+        Ambiente.Consulta("INSERT INTO [Caixa XML Enviado] ([Data], [Loja], [Weekly]) VALUES ('2001-05-10', 929, 0), ('2001-05-20', 929, 0)")
+        ' the date box (the runtime's InputBox: a text box and OK)
+        Dim data As New Timer With {.Interval = 300}
+        AddHandler data.Tick, Sub()
+                                  For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType() Is GetType(Form) AndAlso x.Visible).ToList()
+                                      data.Stop()
+                                      f.Controls.OfType(Of TextBox)().Single().Text = "15/05/2001"
+                                      f.Controls.OfType(Of Button)().Single(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
+                                  Next
+                              End Sub
+        Dim mensagens As New List(Of String)
+        Dim caixas As New Timer With {.Interval = 150}
+        AddHandler caixas.Tick, Sub()
+                                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                        mensagens.Add(CStr(Tela.Membro(f, "msgbox_text")))
+                                        CType(Tela.Membro(f, "buttons"), Button())(0).PerformClick()
+                                    Next
+                                End Sub
+        Try
+            data.Start()
+            caixas.Start()
+            Tela.Clica(principal, "btnMenuManutencaoReenvioXML")
+        Finally
+            data.Dispose()
+            caixas.Dispose()
+            CType(Tela.Membro(principal, "Timer1"), Timer).Dispose()
+            principal.Dispose()
+            ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
+        End Try
+        Assert.Contains(mensagens, Function(m) m.StartsWith("Período ajustado"))
+        Dim ficaram = Ambiente.Consulta("SELECT [Data] FROM [Caixa XML Enviado] WHERE [Loja] = 929").Rows.Cast(Of DataRow).Single()
+        Assert.Equal(New Date(2001, 5, 10), CDate(ficaram("Data")))
     End Sub
 
 End Class
