@@ -19,8 +19,8 @@ Public Class Entrega2Tests
         ' the delivery fee product (997) the screen asks for
         Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 997 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (997, 'TESTE TAXA SAIDA', 1, 1, 'F', 'UN')")
         ' its order, closed and waiting under the delivery table
-        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Nº Cupom Entrega], [Código Cliente], [loja], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Data/Hora], [Data Entrega], [Encerrado], [Situação], [Taxa Entrega]) VALUES " &
-                          "(-8888, 99902, 99902, 1, 601, 'PIZZA MUSSARELA', 1, 25, 1, GETDATE(), GETDATE(), 1, 'ENTREGA FECHADA', 3)")
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Nº Cupom Entrega], [Código Cliente], [Loja Cliente], [loja], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Data/Hora], [Data Entrega], [Encerrado], [Situação], [Taxa Entrega]) VALUES " &
+                          "(-8888, 99902, 99902, 1, 1, 601, 'PIZZA MUSSARELA', 1, 25, 1, GETDATE(), GETDATE(), 1, 'ENTREGA FECHADA', 3)")
         ' the operator's session on this terminal, as the start leaves it
         Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
         Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
@@ -81,6 +81,21 @@ Public Class Entrega2Tests
         Dim saiu = Ambiente.Consulta("SELECT [Nome Funcionário], [Horário Saída] FROM [Movimentação] WHERE [Nº Cupom Entrega] = 99902").Rows(0)
         Assert.True(Not IsDBNull(saiu("Horário Saída")), String.Join(" / ", mensagens))
         Assert.False(IsDBNull(saiu("Nome Funcionário")))
+    End Sub
+
+
+    ' J-054-82: the delivery orders overview lists the waiting order, open, with its customer and
+    ' its items
+    <Fact>
+    Public Sub VisaoGeralDosPedidos()
+        Dim mensagens = Tela.Abre(Of FRM_Visualiza_Cupons_Geral)(Sub() CType(New FRM_Visualiza_Cupons_Geral, Form).ShowDialog(),
+            Sub(t)
+                Dim pedidos = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Dim linha = Enumerable.Range(0, pedidos.DataRowCount).Single(Function(i) Convert.ToString(pedidos.GetRowCellValue(i, "Pedido")) = "99902")
+                Assert.Equal("ABERTO", CStr(pedidos.GetRowCellValue(linha, "Status")))
+                Assert.Equal("TESTE SAIDA", Convert.ToString(pedidos.GetRowCellValue(linha, "Nome Cliente")))
+            End Sub)
+        Assert.Empty(mensagens)
     End Sub
 
 End Class
