@@ -98,6 +98,33 @@ Public Class Entrega2Tests
         Assert.Empty(mensagens)
     End Sub
 
+
+    ' J-054-82: at the delivery central, Status das Lojas shows each store's last contact of the
+    ' capture and the minutes since
+    <Fact>
+    Public Sub StatusDasLojasNaCentral()
+        Ambiente.Consulta("DELETE FROM [Status CE] WHERE [Config Loja] = 99292; DELETE FROM [Lojas] WHERE [Código Loja] = 99292")
+        Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Nome Loja]) VALUES (99292, 'TESTE LOJA CAPTURA'); INSERT INTO [Status CE] ([Config Loja], [Data/Hora]) VALUES (99292, DATEADD(minute, -10, GETDATE()))")
+        Config.Config_Entrega_Central_de_Entrega_Central = True
+        Try
+            Dim mensagens = Tela.Abre(Of Frm_Status_Captura)(Sub() FuncoesDados.StatusCapturaCE(True),
+                Sub(t)
+                    Try
+                        Dim lojas = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                        Dim linha = Enumerable.Range(0, lojas.DataRowCount).Single(Function(i) Convert.ToString(lojas.GetRowCellValue(i, "Nº Loja")) = "99292")
+                        Assert.Equal("TESTE LOJA CAPTURA", CStr(lojas.GetRowCellValue(linha, "Nome Loja")))
+                        Assert.InRange(CInt(lojas.GetRowCellValue(linha, "Tempo")), 9, 11)
+                    Finally
+                        t.GetType().GetField("AllowClose", Tela.Flags).SetValue(t, True)
+                    End Try
+                End Sub)
+            Assert.Empty(mensagens)
+        Finally
+            Config.Config_Entrega_Central_de_Entrega_Central = False
+            Ambiente.Consulta("DELETE FROM [Status CE] WHERE [Config Loja] = 99292; DELETE FROM [Lojas] WHERE [Código Loja] = 99292")
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>
