@@ -275,4 +275,15 @@ Public Class Entrega2CaixaTests
         Assert.Equal(New Date(2001, 5, 10), CDate(ficaram("Data")))
     End Sub
 
+
+    ' J-054-94: Manutenção ▸ Importação ▸ Fechamentos starts the importer program; where it is not
+    ' installed the launch stops with its own message
+    <Fact>
+    Public Sub ImportacaoSemOPrograma()
+        Dim iniciou As Boolean = True
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() iniciou = FuncoesDados.TelaImportaFechamento(False))
+        Assert.False(iniciou)
+        Assert.Contains(mensagens, Function(m) m.Contains("Importacao.exe"" executavel de importação não foi encontrado"))
+    End Sub
+
 End Class
