@@ -138,7 +138,7 @@ AS
 SELECT M.[Nº Cupom Entrega], MAX(ISNULL(C.[Telefone], M.[telefone])) AS [Telefone], MAX(ISNULL(C.[Nome Cliente], M.[Nome Cliente])) AS [Nome Cliente],
 MAX(C.[Endereço]) AS [Endereço], MIN(ISNULL(M.[Data Entrega], M.[Data/Hora])) AS [Data Entrega],
 DATEDIFF(minute, MIN(ISNULL(M.[Data Entrega], M.[Data/Hora])), GETDATE()) AS [Minutos], MAX(M.[Horário Saída]) AS [Horário Saída],
-MAX(M.[Horario Previsto]) AS [Previsao], MAX(M.[Nome Funcionário]) AS [Nome Funcionário], MAX(M.[Código Cliente]) AS [Código Cliente],
+MAX(ISNULL(M.[Horario Previsto], M.[Data/Hora])) AS [Previsao], MAX(M.[Nome Funcionário]) AS [Nome Funcionário], MAX(M.[Código Cliente]) AS [Código Cliente],
 MAX(CAST(ISNULL(M.[Retirada Balcão], 0) AS int)) AS [Retirada Balcão]
 FROM [Movimentação] M LEFT JOIN [Clientes] C ON C.[Código Cliente] = M.[Código Cliente] AND C.[Loja] = @Loja
 WHERE M.[Nº Cupom Entrega] IS NOT NULL AND M.[Mesa] = -8888 AND ISNULL(M.[loja], @Loja) = @Loja

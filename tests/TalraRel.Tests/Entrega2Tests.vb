@@ -125,6 +125,24 @@ Public Class Entrega2Tests
         End Try
     End Sub
 
+
+    ' J-054-78: the smaller delivery map (the sales map of the delivery screen) lists the order
+    ' waiting under the delivery table, with its customer
+    <Fact>
+    Public Sub MapaMenorMostraPedidoEmEspera()
+        Dim mapa As New FRM_Vendas_Entrega_Mapa
+        Try
+            CType(Tela.Membro(mapa, "txtClienteMapa"), Control).Text = "0"
+            Dim carregado As Boolean
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() carregado = mapa.PageLoad())
+            Assert.True(carregado, String.Join(" / ", mensagens))
+            Dim pedido = CType(Tela.Membro(mapa, "ListaPedidos"), ListView).Items.Cast(Of ListViewItem)().Single(Function(l) l.Text = "99902")
+            Assert.Equal("TESTE SAIDA", pedido.SubItems(2).Text)
+        Finally
+            mapa.Dispose()
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>
