@@ -8181,6 +8181,8 @@ AS
 -- one receipt of the register's closing: its gross and net (after the card fee @Taxa, a percentage) amounts and due date
 INSERT INTO [Recebimentos] ([Loja], [Data Caixa], [Nº Caixa], [Nº Fechamento], [Data Operacao], [Operador], [Tipo Pagamento], [Lote], [Valor Total], [Conta Depósito], [Data Vencimento], [Valor Líquido], [Taxa], [Compensado], [Cartão], [Ticket], [Data/Hora Abertura], [Período], [Plano Contas 1], [Plano Contas 2], [N Controle], [NumeroDocumentoDebitoAutomatico])
 VALUES (@Loja, @Data_Caixa, @Nº_Caixa, @Nº_Fechamento, GETDATE(), @Operador, @Tipo_Pagamento, @Lote, @Valor, @ContaDeposito, @Vencimento, @ValorLiquido, @Taxa, @Compensado, @Cartao, @Ticket, @DataHoraAbertura, @Período, @Plano1, @Plano2, @Controle, @NumeroDocumentoDebitoAutomatico)
+-- and the closing's payment line (@Controle) it comes from is reconciled
+UPDATE [Conciliação de Caixa] SET [Conciliado] = 1 WHERE [Controle] = @Controle
 GO
 CREATE PROCEDURE [Conciliacao_Pendentes_Carrega_Grade]
 @Loja int = NULL
@@ -15407,10 +15409,11 @@ CREATE PROCEDURE [Seleciona_Pedido_Entrega]
 @Loja int = NULL,
 @Nº_Cupom_Entrega int = NULL
 AS
--- a customer's delivery order (its coupon) on the delivery table, with when it left and its receipt
-SELECT TOP 1 [Horário Saída], [COO], [CodigoExterno], [Retirada Balcão], [Loja Destino Pedido], [Nº Cupom Entrega], [Código Cliente], [MESA]
-FROM [Movimentação]
-WHERE (@Mesa IS NULL OR [MESA] = @Mesa) AND [Código Cliente] = @Código_Cliente AND [loja] = @Loja AND [Nº Cupom Entrega] = @Nº_Cupom_Entrega
+-- a customer's delivery order (its coupon) on the delivery table, with when it left, its driver,
+-- payment and receipt; order 0: the customer's order (or items on hold) waiting on that table
+SELECT TOP 1 * FROM [Movimentação]
+WHERE (@Mesa IS NULL OR [MESA] = @Mesa) AND [Código Cliente] = @Código_Cliente AND ISNULL([loja], @Loja) = @Loja
+AND (ISNULL(@Nº_Cupom_Entrega, 0) = 0 OR [Nº Cupom Entrega] = @Nº_Cupom_Entrega)
 ORDER BY [Contador Unico]
 GO
 CREATE PROCEDURE [Select_Estoque_Cupom_Cancelado]
