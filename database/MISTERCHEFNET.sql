@@ -15376,7 +15376,7 @@ VALUES (@OperacaoData, @Valor, @Tipo_Pagamento, @Cupom, @Operador, @Periodo, @C�
 GO
 CREATE PROCEDURE [Selecao_Vendas_Verifica_Caixa_Finalizado]
 AS
-SELECT * FROM [Caixa]
+SELECT TOP 1 [Contador], [Finalizado], [Data/Hora Fechamento], [Data/Hora Abertura], [Período Abertura], [Nº Caixa] FROM [Fechamento de Caixa] ORDER BY [Contador] DESC
 GO
 CREATE PROCEDURE [Seleciona_Cliente_Pedido_Entrega]
 AS
