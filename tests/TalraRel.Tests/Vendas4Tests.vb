@@ -16,6 +16,8 @@ Public Class Vendas4Tests
         Licenca_MesaNFD = False
         Config.msMODO_SISTEMA = ModoSistema.Retaguarda
         ComCLS.FrmVenda = Nothing
+        ComCLS.CodigoDesconto = ""
+        ComCLS.DescontoNormal = 0
         Tela.Fim()
     End Sub
 
@@ -36,6 +38,34 @@ Public Class Vendas4Tests
         Assert.DoesNotContain("Balcão", telas)
         Assert.Contains("Sua licença de uso não possui o módulo Balcão habilitado !", mensagens)
         Assert.Equal("", ComCLS.FrmVenda)
+    End Sub
+
+    ' J-054-53: the standard discount (X1) the sale screens apply: 10 % of a 25,00 sale gives
+    ' 2,50; with no reason the screen refuses with its message, with one it hands the amount back
+    <Fact>
+    Public Sub DescontoPadraoValidado()
+        ComCLS.CodigoDesconto = "X1"
+        Dim aceito As Boolean
+        Dim reais As String = ""
+        ' the OK button, as the operator taps it
+        Dim ok = Sub(t As FRM_Desconto)
+                     t.GetType().GetMethod("sbtOk_Click", Flags).Invoke(t, {Membro(t, "sbtOk"), EventArgs.Empty})
+                     Application.DoEvents()
+                 End Sub
+        Dim mensagens = Tela.Abre(Of FRM_Desconto)(Sub() aceito = FuncoesDados.ValidaTipoDesconto("928", "25,00"),
+            Sub(t)
+                CType(Membro(t, "txtPorcentagem"), Control).Text = "10"
+                reais = CType(Membro(t, "txtReais"), Control).Text
+                ok(t)
+                Assert.True(t.Visible)
+                CType(Membro(t, "txtMotivo"), Control).Text = "TESTE CLIENTE"
+                ok(t)
+            End Sub)
+        Assert.Equal("2,50", reais)
+        Assert.Equal({"Coloque um motivo para esse desconto !"}, mensagens)
+        Assert.True(aceito)
+        Assert.Equal(2.5D, CDec(ComCLS.DescontoNormal))
+        Assert.Equal("TESTE CLIENTE", ComCLS.ExpliqueDesconto)
     End Sub
 
 End Class
