@@ -7,14 +7,71 @@ Imports Xunit
 Public Class Vendas4Tests
     Implements IDisposable
 
+    Private Const Produto1 As Integer = 992841
+    Private Const Produto2 As Integer = 992842
+    Private Const Caixa As String = "48"
+
     Public Sub New()
         Tela.Retaguarda()
         ComCLS.FrmVenda = ""
+        Limpa()
+        For Each p In {Produto1, Produto2}
+            Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos], [Subgrupo], [Não exibir no cardápio], [ExibirComoAdicional]) " &
+                              "VALUES (" & p & ", 'TESTE VENDAS4 " & p & "', " & If(p = Produto1, "8", "3.5") & ", 1, 0, 'F', 0, 0, 100, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0, 'TESTE SUB48', 0, 0)")
+        Next
     End Sub
 
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & "); " &
+                          "DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = " & Caixa & "; " &
+                          "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")")
+    End Sub
+
+    ' the till as a passed licence check with NFC-e starts it (mInicio "PDV"), on register 48
+    ' opened today, with the operator's session on this terminal
+    Private Shared Sub Pdv()
+        Config.Licenca_NFCe = True
+        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Licenca_Office = True
+        Licenca_TerminalServer = "0"
+        Config.ConfigUsuarioCodigo = "1"
+        Config.ConfigUsuarioNome = "ADMINISTRADOR"
+        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
+        Config.CaixaNumero = Caixa
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 50, 'ADMINISTRADOR', 1, " & Caixa & ", '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+    End Sub
+
+    ' the counter sale (the selector's "Balcão") with both products on it, then the steps
+    Private Shared Function Balcao(ByVal passos As Action(Of FRM_Vendas_Balcao)) As List(Of String)
+        Pdv()
+        ComCLS.FrmVenda = "Balcão"
+        Return Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
+            Sub(t)
+                Try
+                    For Each p In {Produto1, Produto2}
+                        CType(Membro(t, "txtInputDado"), Control).Text = CStr(p)
+                        t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
+                        t.AnalisaEnter(False)
+                        Application.DoEvents()
+                        t.AnalisaEnter(False)
+                        Application.DoEvents()
+                    Next
+                    passos(t)
+                Finally
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
         Licenca_MesaNFD = False
-        Config.msMODO_SISTEMA = ModoSistema.Retaguarda
+        Config.Licenca_NFCe = False
+        Config.CaixaNumero = "1"
+        Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"})
         ComCLS.FrmVenda = Nothing
         ComCLS.CodigoDesconto = ""
         ComCLS.DescontoNormal = 0
@@ -66,6 +123,24 @@ Public Class Vendas4Tests
         Assert.True(aceito)
         Assert.Equal(2.5D, CDec(ComCLS.DescontoNormal))
         Assert.Equal("TESTE CLIENTE", ComCLS.ExpliqueDesconto)
+    End Sub
+
+    ' J-054-54: the counter sale's "−" (cancel the last item) with no row chosen on the list: the
+    ' last item leaves the sale, the first stays
+    <Fact>
+    Public Sub BalcaoCancelaUltimoItem()
+        Dim itens, antes As Integer
+        Dim mensagens = Balcao(Sub(t)
+                                   antes = Ambiente.Consulta("SELECT 1 FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")").Rows.Count
+                                   t.GetType().GetMethod("AnalisaMenos", Flags).Invoke(t, {False, True})
+                                   Application.DoEvents()
+                                   itens = CType(Membro(t, "lstProduto"), ListView).Items.Cast(Of ListViewItem)().Count(Function(i) i.Text <> "" AndAlso i.ImageIndex <> 3)
+                               End Sub)
+        Dim movimento = Ambiente.Consulta("SELECT [Código Produto] FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")")
+        Assert.Equal(2, antes)
+        Assert.True(movimento.Rows.Count = 1, movimento.Rows.Count & ": " & String.Join(" / ", mensagens))
+        Assert.Equal(CDbl(Produto1), CDbl(movimento.Rows(0)(0)))
+        Assert.Equal(1, itens)
     End Sub
 
 End Class
