@@ -1,3 +1,4 @@
+Imports System.Data
 Imports System.Windows.Forms
 Imports Xunit
 
@@ -10,6 +11,8 @@ Public Class Vendas4Tests
     Private Const Produto1 As Integer = 992841
     Private Const Produto2 As Integer = 992842
     Private Const Caixa As String = "48"
+    Private Const Origem As Integer = 9481
+    Private Const Destino As Integer = 9482
 
     Public Sub New()
         Tela.Retaguarda()
@@ -22,9 +25,11 @@ Public Class Vendas4Tests
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & "); " &
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR [MESA] IN (" & Origem & "," & Destino & "); " &
+                          "DELETE FROM [Transferencia Mesa] WHERE [Mesa Origem] IN ('" & Origem & "','" & Destino & "'); " &
+                          "DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
                           "DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = " & Caixa & "; " &
-                          "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")")
+                          "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR ([Código Produto] = 999 AND [Nome Produto] = 'TESTE SERVICO')")
     End Sub
 
     ' the till as a passed licence check with NFC-e starts it (mInicio "PDV"), on register 48
@@ -141,6 +146,61 @@ Public Class Vendas4Tests
         Assert.True(movimento.Rows.Count = 1, movimento.Rows.Count & ": " & String.Join(" / ", mensagens))
         Assert.Equal(CDbl(Produto1), CDbl(movimento.Rows(0)(0)))
         Assert.Equal(1, itens)
+    End Sub
+
+    ' J-054-55: at the table screen, the table's number, Transferência (F7), the destination and
+    ' Enter open the transfer screen; "Transfere" (all items) and OK, confirmed, move both items
+    <Fact>
+    Public Sub MesaTransferidaPelaTelaDeTransferencia()
+        For Each p In {Produto1, Produto2}
+            Ambiente.Consulta("INSERT INTO [Movimentação] ([MESA], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Valor Desconto], [Contador Inteiros], [Numero Sequencia], [Terminal], [Loja Cliente], [Operador], [Impresso], [Encerrado], [Situação], [1/3], [Cobrar Serviço], [Código Adicional], [Data/Hora]) " &
+                              "VALUES (" & Origem & ", " & p & ", 'TESTE VENDAS4 " & p & "', 1, 10, 0, " & (p - Produto1 + 1) & ", 1, " & Config.TerminalNumero & ", 1, 'ADMINISTRADOR', 1, 1, 'MESA ABERTA', 0, 1, 0, GETDATE())")
+        Next
+        ' the service product (999) the table screen needs, where the store lacks it
+        Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 999 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (999, 'TESTE SERVICO', 10, 1, 'F', 'UN')")
+        ComCLS.FrmVenda = "Mesa"
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Dim abriu As String = ""
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.OfType(Of FRM_Vendas_Transferencias)().Where(Function(x) x.Visible).ToList()
+                                         relogio.Stop()
+                                         abriu = f.Text
+                                         f.GetType().GetMethod("btnTransfere_Click", Flags).Invoke(f, {Nothing, EventArgs.Empty})
+                                         f.GetType().GetMethod("btnOK_Touch_Click", Flags).Invoke(f, {Nothing, EventArgs.Empty})
+                                         Application.DoEvents()
+                                         If f.Visible Then f.Close()
+                                     Next
+                                 End Sub
+        Dim prompt As String = ""
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Cartao_Consumo)(Sub() FuncoesDados.FrmVendaCartao(Nothing, False),
+            Sub(t)
+                Try
+                    Dim ate = Date.Now.AddSeconds(20)
+                    While CType(Membro(t, "lblOperacoes"), Control).Text <> "Mesa" AndAlso Date.Now < ate
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(50)
+                    End While
+                    CType(Membro(t, "txtInputDado"), Control).Text = CStr(Origem)
+                    Tela.Clica(t, "btnMenuTransferencia")
+                    prompt = CType(Membro(t, "lblOperacoes"), Control).Text
+                    CType(Membro(t, "txtInputDado"), Control).Text = CStr(Destino)
+                    relogio.Start()
+                    t.AnalisaEnter(False)
+                    Application.DoEvents()
+                Finally
+                    relogio.Dispose()
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Assert.Equal("Transferir para", prompt)
+        Assert.True(abriu <> "", String.Join(" / ", mensagens))
+        Assert.Contains("Transferir da mesa " & Origem & " para a mesa " & Destino & " ?", mensagens)
+        Dim naOrigem = Ambiente.Consulta("SELECT [Código Produto], [Quantidade] FROM [Movimentação] WHERE [MESA] = " & Origem)
+        Assert.True(naOrigem.Rows.Count = 0, String.Join(";", naOrigem.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "x" & r(1))) & ": " & String.Join(" / ", mensagens))
+        Assert.Equal(2, Ambiente.Consulta("SELECT 1 FROM [Movimentação] WHERE [MESA] = " & Destino).Rows.Count)
     End Sub
 
 End Class
