@@ -203,4 +203,44 @@ Public Class Vendas4Tests
         Assert.Equal(2, Ambiente.Consulta("SELECT 1 FROM [Movimentação] WHERE [MESA] = " & Destino).Rows.Count)
     End Sub
 
+    ' J-054-57: the table screen's "Mensagem p/ Ponto de Produção" (its opener, with the table,
+    ' attendant and register): the kitchen chosen, a message sent; the kitchen printer's slip is in
+    ' the spool with the point, the table and the text
+    <Fact>
+    Public Sub MensagemImpressaNaCozinha()
+        Dim spool = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/Spool")
+        Dim antes = IO.Directory.GetFiles(spool)
+        Dim mensagens = Tela.Abre(Of FRM_Envio_MSG_Ponto_Producao)(Sub() FuncoesDados.TelaMsgPontoProducao(Origem, "ADMINISTRADOR", Caixa),
+            Sub(t)
+                Dim lista = CType(Membro(t, "ListViewImpressoras"), ListView)
+                lista.Items(lista.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "COZINHA").Index).Selected = True
+                CType(Membro(t, "txtMsg"), Control).Text = "TESTE SEM CEBOLA NA MESA"
+                t.GetType().GetMethod("btnEnviar_Touch_Click", Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                Application.DoEvents()
+            End Sub)
+        Assert.Contains("Mensagem enviada com sucesso.", mensagens)
+        Dim impressos = IO.Directory.GetFiles(spool).Except(antes).ToList()
+        Assert.True(impressos.Count = 1, String.Join(" / ", mensagens))
+        Dim texto = IO.File.ReadAllText(impressos(0), Text.Encoding.Default)
+        Assert.Contains("COZINHA", texto)
+        Assert.Contains("MESA: " & Origem, texto)
+        Assert.Contains("TESTE SEM CEBOLA NA MESA", texto)
+    End Sub
+
+    ' a message with no production point chosen is refused with its message, and nothing is printed
+    <Fact>
+    Public Sub MensagemSemPontoRecusada()
+        Dim spool = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/Spool")
+        Dim antes = IO.Directory.GetFiles(spool)
+        Dim mensagens = Tela.Abre(Of FRM_Envio_MSG_Ponto_Producao)(Sub() FuncoesDados.TelaMsgPontoProducao(Origem, "ADMINISTRADOR", Caixa),
+            Sub(t)
+                CType(Membro(t, "ListViewImpressoras"), ListView).SelectedItems.Clear()
+                CType(Membro(t, "txtMsg"), Control).Text = "TESTE"
+                t.GetType().GetMethod("btnEnviar_Touch_Click", Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                Application.DoEvents()
+            End Sub)
+        Assert.Equal({"Selecione um ponto de produção."}, mensagens)
+        Assert.Empty(IO.Directory.GetFiles(spool).Except(antes))
+    End Sub
+
 End Class
