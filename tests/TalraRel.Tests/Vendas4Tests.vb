@@ -79,6 +79,8 @@ Public Class Vendas4Tests
         Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"})
         ComCLS.FrmVenda = Nothing
         ComCLS.CodigoDesconto = ""
+        ComCLS.UsandoECF = False
+        FuncoesDados.ClienteEcfNfe = New ClienteEcf()
         ComCLS.DescontoNormal = 0
         Tela.Fim()
     End Sub
@@ -241,6 +243,40 @@ Public Class Vendas4Tests
             End Sub)
         Assert.Equal({"Selecione um ponto de produção."}, mensagens)
         Assert.Empty(IO.Directory.GetFiles(spool).Except(antes))
+    End Sub
+
+    ' J-054-52: the counter sale's Operações ▸ Identifica Consumidor before the receipt opens (a
+    ' till with its ECF): an invalid CPF is refused with its message, a valid one identifies the
+    ' consumer of the sale
+    <Fact>
+    Public Sub BalcaoIdentificaConsumidor()
+        Pdv()
+        ComCLS.FrmVenda = "Balcão"
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.OfType(Of FRM_Cadastro_Cliente_ECFNFD)().Where(Function(x) x.Visible).ToList()
+                                         relogio.Stop()
+                                         Dim continua = Sub() f.GetType().GetMethod("btnMenu_Continua_ItemClick", Flags).Invoke(f, {Nothing, Nothing})
+                                         CType(Membro(f, "txtCPF"), Control).Text = "12345678900"
+                                         continua()
+                                         CType(Membro(f, "txtCPF"), Control).Text = "52998224725"
+                                         continua()
+                                         If f.Visible Then f.Close()
+                                     Next
+                                 End Sub
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
+            Sub(t)
+                Try
+                    ComCLS.UsandoECF = True
+                    relogio.Start()
+                    Tela.Clica(t, "btnMenuConsumidorIdentifica")
+                Finally
+                    relogio.Dispose()
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Assert.Contains("CPF Inválido. Verifique os valores digitados!", mensagens)
+        Assert.Equal("52998224725", FuncoesDados.ClienteEcfNfe.CPF)
     End Sub
 
 End Class
