@@ -165,11 +165,13 @@ Public Class Vendas4Tests
         Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
         Ambiente.Consulta("INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
         Dim abriu As String = ""
+        Dim transferencia As Form = Nothing
         Dim relogio As New Timer With {.Interval = 300}
         AddHandler relogio.Tick, Sub()
                                      For Each f In Application.OpenForms.OfType(Of FRM_Vendas_Transferencias)().Where(Function(x) x.Visible).ToList()
                                          relogio.Stop()
                                          abriu = f.Text
+                                         transferencia = f
                                          f.GetType().GetMethod("btnTransfere_Click", Flags).Invoke(f, {Nothing, EventArgs.Empty})
                                          f.GetType().GetMethod("btnOK_Touch_Click", Flags).Invoke(f, {Nothing, EventArgs.Empty})
                                          Application.DoEvents()
@@ -194,6 +196,8 @@ Public Class Vendas4Tests
                     Application.DoEvents()
                 Finally
                     relogio.Dispose()
+                    ' the transfer screen, which its opener leaves undisposed, disposed on this thread
+                    If transferencia IsNot Nothing Then transferencia.Dispose()
                     t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
                 End Try
             End Sub)
@@ -277,6 +281,59 @@ Public Class Vendas4Tests
             End Sub)
         Assert.Contains("CPF Inválido. Verifique os valores digitados!", mensagens)
         Assert.Equal("52998224725", FuncoesDados.ClienteEcfNfe.CPF)
+    End Sub
+
+    ' J-054-50: the selector's "Contingência" (the counter sale in emergency mode): both products
+    ' sold are the counter's items in [Movimentação]; extra change, not offered in emergency mode,
+    ' is refused with its message
+    <Fact>
+    Public Sub ContingenciaVendeERecusaTrocoExtra()
+        Pdv()
+        ComCLS.FrmVenda = "Contingência"
+        ' the manual-invoice pad the configuration numbers (its last number), whose next number the
+        ' emergency sale takes, confirmed on its screen
+        Dim bnf = Ambiente.Consulta("SELECT ISNULL([Numero Fim BNF], 0), ISNULL([Serie BNF], ''), ISNULL([Subserie BNF], ''), (SELECT ISNULL(MAX([Nº BNF Atual]), 0) FROM [Nº BNF Atual]) FROM [Configurações Geral]").Rows(0)
+        Ambiente.Consulta("UPDATE [Configurações Geral] SET [Numero Fim BNF] = 999999999, [Serie BNF] = 'D', [Subserie BNF] = '1'")
+        Dim nota As String = ""
+        Dim notas As New List(Of Form)
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.OfType(Of FRM_Nota_Fiscal_Identificacao)().Where(Function(x) x.Visible AndAlso CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(x))).ToList()
+                                         relogio.Stop()
+                                         nota = CType(Membro(f, "txtNumeroBNF"), Control).Text
+                                         notas.Add(f)
+                                         Tela.Clica(f, "btnMenuOk")
+                                         relogio.Start()
+                                     Next
+                                 End Sub
+        Dim contingencia As Boolean
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, True),
+            Sub(t)
+                Try
+                    relogio.Start()
+                    contingencia = t.ModoContingencia
+                    For Each p In {Produto1, Produto2}
+                        CType(Membro(t, "txtInputDado"), Control).Text = CStr(p)
+                        t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
+                        t.AnalisaEnter(False)
+                        Application.DoEvents()
+                        t.AnalisaEnter(False)
+                        Application.DoEvents()
+                    Next
+                    Tela.Clica(t, "btnMenuTroco_Extra")
+                Finally
+                    relogio.Dispose()
+                    ' the pad's screens, which their opener leaves undisposed, disposed on this thread
+                    notas.ForEach(Sub(f) f.Dispose())
+                    Ambiente.Consulta("UPDATE [Configurações Geral] SET [Numero Fim BNF] = " & CInt(bnf(0)) & ", [Serie BNF] = NULLIF('" & CStr(bnf(1)) & "', ''), [Subserie BNF] = NULLIF('" & CStr(bnf(2)) & "', ''); DELETE FROM [Nº BNF Atual] WHERE [Nº BNF Atual] > " & CLng(bnf(3)))
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Assert.True(contingencia)
+        Assert.True(nota <> "", String.Join(" / ", mensagens))
+        Assert.Contains("Operação não disponível para o modo emergencial!", mensagens)
+        Dim movimento = Ambiente.Consulta("SELECT [Código Produto] FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")")
+        Assert.True(movimento.Rows.Count = 2, String.Join(" / ", mensagens))
     End Sub
 
 End Class
