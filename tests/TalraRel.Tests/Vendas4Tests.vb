@@ -1,0 +1,339 @@
+Imports System.Data
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' Sales (J-054-46..57): the sales selector, behind the licence check of a plain back office.
+''' </summary>
+Public Class Vendas4Tests
+    Implements IDisposable
+
+    Private Const Produto1 As Integer = 992841
+    Private Const Produto2 As Integer = 992842
+    Private Const Caixa As String = "48"
+    Private Const Origem As Integer = 9481
+    Private Const Destino As Integer = 9482
+
+    Public Sub New()
+        Tela.Retaguarda()
+        ComCLS.FrmVenda = ""
+        Limpa()
+        For Each p In {Produto1, Produto2}
+            Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos], [Subgrupo], [Não exibir no cardápio], [ExibirComoAdicional]) " &
+                              "VALUES (" & p & ", 'TESTE VENDAS4 " & p & "', " & If(p = Produto1, "8", "3.5") & ", 1, 0, 'F', 0, 0, 100, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0, 'TESTE SUB48', 0, 0)")
+        Next
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR [MESA] IN (" & Origem & "," & Destino & "); " &
+                          "DELETE FROM [Transferencia Mesa] WHERE [Mesa Origem] IN ('" & Origem & "','" & Destino & "'); " &
+                          "DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
+                          "DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = " & Caixa & "; " &
+                          "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR ([Código Produto] = 999 AND [Nome Produto] = 'TESTE SERVICO')")
+    End Sub
+
+    ' the till as a passed licence check with NFC-e starts it (mInicio "PDV"), on register 48
+    ' opened today, with the operator's session on this terminal
+    Private Shared Sub Pdv()
+        Config.Licenca_NFCe = True
+        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Licenca_Office = True
+        Licenca_TerminalServer = "0"
+        Config.ConfigUsuarioCodigo = "1"
+        Config.ConfigUsuarioNome = "ADMINISTRADOR"
+        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
+        Config.CaixaNumero = Caixa
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 50, 'ADMINISTRADOR', 1, " & Caixa & ", '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+    End Sub
+
+    ' the counter sale (the selector's "Balcão") with both products on it, then the steps
+    Private Shared Function Balcao(ByVal passos As Action(Of FRM_Vendas_Balcao)) As List(Of String)
+        Pdv()
+        ComCLS.FrmVenda = "Balcão"
+        Return Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
+            Sub(t)
+                Try
+                    For Each p In {Produto1, Produto2}
+                        CType(Membro(t, "txtInputDado"), Control).Text = CStr(p)
+                        t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
+                        t.AnalisaEnter(False)
+                        Application.DoEvents()
+                        t.AnalisaEnter(False)
+                        Application.DoEvents()
+                    Next
+                    passos(t)
+                Finally
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Licenca_MesaNFD = False
+        Config.Licenca_NFCe = False
+        Config.CaixaNumero = "1"
+        Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"})
+        ComCLS.FrmVenda = Nothing
+        ComCLS.CodigoDesconto = ""
+        ComCLS.UsandoECF = False
+        FuncoesDados.ClienteEcfNfe = New ClienteEcf()
+        ComCLS.DescontoNormal = 0
+        Tela.Fim()
+    End Sub
+
+    ' J-054-46: Vendas ▸ Seletor de Vendas (the selector as the menu item opens it) lists the
+    ' screens the licence holds; in PDV mode a screen the licence lacks is refused with its message
+    ' and none opens
+    <Fact>
+    Public Sub SeletorListaTelasERecusaSemLicenca()
+        Licenca_MesaNFD = True
+        Dim telas As New List(Of String)
+        Dim mensagens = Tela.Abre(Of FRM_Seletor_Tela_Vendas)(Sub() FuncoesDados.TelaSeletorVenda(False, Nothing, False, Nothing),
+            Sub(t)
+                telas.AddRange(CType(Membro(t, "lstFuncao"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+                Config.msMODO_SISTEMA = ModoSistema.PDV
+                Assert.False(t.TelaVerificaEscolhida("Balcão", True, Nothing))
+            End Sub)
+        Assert.Contains("Mesa", telas)
+        Assert.DoesNotContain("Balcão", telas)
+        Assert.Contains("Sua licença de uso não possui o módulo Balcão habilitado !", mensagens)
+        Assert.Equal("", ComCLS.FrmVenda)
+    End Sub
+
+    ' J-054-53: the standard discount (X1) the sale screens apply: 10 % of a 25,00 sale gives
+    ' 2,50; with no reason the screen refuses with its message, with one it hands the amount back
+    <Fact>
+    Public Sub DescontoPadraoValidado()
+        ComCLS.CodigoDesconto = "X1"
+        Dim aceito As Boolean
+        Dim reais As String = ""
+        ' the OK button, as the operator taps it
+        Dim ok = Sub(t As FRM_Desconto)
+                     t.GetType().GetMethod("sbtOk_Click", Flags).Invoke(t, {Membro(t, "sbtOk"), EventArgs.Empty})
+                     Application.DoEvents()
+                 End Sub
+        Dim mensagens = Tela.Abre(Of FRM_Desconto)(Sub() aceito = FuncoesDados.ValidaTipoDesconto("928", "25,00"),
+            Sub(t)
+                CType(Membro(t, "txtPorcentagem"), Control).Text = "10"
+                reais = CType(Membro(t, "txtReais"), Control).Text
+                ok(t)
+                Assert.True(t.Visible)
+                CType(Membro(t, "txtMotivo"), Control).Text = "TESTE CLIENTE"
+                ok(t)
+            End Sub)
+        Assert.Equal("2,50", reais)
+        Assert.Equal({"Coloque um motivo para esse desconto !"}, mensagens)
+        Assert.True(aceito)
+        Assert.Equal(2.5D, CDec(ComCLS.DescontoNormal))
+        Assert.Equal("TESTE CLIENTE", ComCLS.ExpliqueDesconto)
+    End Sub
+
+    ' J-054-54: the counter sale's "−" (cancel the last item) with no row chosen on the list: the
+    ' last item leaves the sale, the first stays
+    <Fact>
+    Public Sub BalcaoCancelaUltimoItem()
+        Dim itens, antes As Integer
+        Dim mensagens = Balcao(Sub(t)
+                                   antes = Ambiente.Consulta("SELECT 1 FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")").Rows.Count
+                                   t.GetType().GetMethod("AnalisaMenos", Flags).Invoke(t, {False, True})
+                                   Application.DoEvents()
+                                   itens = CType(Membro(t, "lstProduto"), ListView).Items.Cast(Of ListViewItem)().Count(Function(i) i.Text <> "" AndAlso i.ImageIndex <> 3)
+                               End Sub)
+        Dim movimento = Ambiente.Consulta("SELECT [Código Produto] FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")")
+        Assert.Equal(2, antes)
+        Assert.True(movimento.Rows.Count = 1, movimento.Rows.Count & ": " & String.Join(" / ", mensagens))
+        Assert.Equal(CDbl(Produto1), CDbl(movimento.Rows(0)(0)))
+        Assert.Equal(1, itens)
+    End Sub
+
+    ' J-054-55: at the table screen, the table's number, Transferência (F7), the destination and
+    ' Enter open the transfer screen; "Transfere" (all items) and OK, confirmed, move both items
+    <Fact>
+    Public Sub MesaTransferidaPelaTelaDeTransferencia()
+        For Each p In {Produto1, Produto2}
+            Ambiente.Consulta("INSERT INTO [Movimentação] ([MESA], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Valor Desconto], [Contador Inteiros], [Numero Sequencia], [Terminal], [Loja Cliente], [Operador], [Impresso], [Encerrado], [Situação], [1/3], [Cobrar Serviço], [Código Adicional], [Data/Hora]) " &
+                              "VALUES (" & Origem & ", " & p & ", 'TESTE VENDAS4 " & p & "', 1, 10, 0, " & (p - Produto1 + 1) & ", 1, " & Config.TerminalNumero & ", 1, 'ADMINISTRADOR', 1, 1, 'MESA ABERTA', 0, 1, 0, GETDATE())")
+        Next
+        ' the service product (999) the table screen needs, where the store lacks it
+        Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 999 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (999, 'TESTE SERVICO', 10, 1, 'F', 'UN')")
+        ComCLS.FrmVenda = "Mesa"
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Dim abriu As String = ""
+        Dim transferencia As Form = Nothing
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.OfType(Of FRM_Vendas_Transferencias)().Where(Function(x) x.Visible).ToList()
+                                         relogio.Stop()
+                                         abriu = f.Text
+                                         transferencia = f
+                                         f.GetType().GetMethod("btnTransfere_Click", Flags).Invoke(f, {Nothing, EventArgs.Empty})
+                                         f.GetType().GetMethod("btnOK_Touch_Click", Flags).Invoke(f, {Nothing, EventArgs.Empty})
+                                         Application.DoEvents()
+                                         If f.Visible Then f.Close()
+                                     Next
+                                 End Sub
+        Dim prompt As String = ""
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Cartao_Consumo)(Sub() FuncoesDados.FrmVendaCartao(Nothing, False),
+            Sub(t)
+                Try
+                    Dim ate = Date.Now.AddSeconds(20)
+                    While CType(Membro(t, "lblOperacoes"), Control).Text <> "Mesa" AndAlso Date.Now < ate
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(50)
+                    End While
+                    CType(Membro(t, "txtInputDado"), Control).Text = CStr(Origem)
+                    Tela.Clica(t, "btnMenuTransferencia")
+                    prompt = CType(Membro(t, "lblOperacoes"), Control).Text
+                    CType(Membro(t, "txtInputDado"), Control).Text = CStr(Destino)
+                    relogio.Start()
+                    t.AnalisaEnter(False)
+                    Application.DoEvents()
+                Finally
+                    relogio.Dispose()
+                    ' the transfer screen, which its opener leaves undisposed, disposed on this thread
+                    If transferencia IsNot Nothing Then transferencia.Dispose()
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Assert.Equal("Transferir para", prompt)
+        Assert.True(abriu <> "", String.Join(" / ", mensagens))
+        Assert.Contains("Transferir da mesa " & Origem & " para a mesa " & Destino & " ?", mensagens)
+        Dim naOrigem = Ambiente.Consulta("SELECT [Código Produto], [Quantidade] FROM [Movimentação] WHERE [MESA] = " & Origem)
+        Assert.True(naOrigem.Rows.Count = 0, String.Join(";", naOrigem.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "x" & r(1))) & ": " & String.Join(" / ", mensagens))
+        Assert.Equal(2, Ambiente.Consulta("SELECT 1 FROM [Movimentação] WHERE [MESA] = " & Destino).Rows.Count)
+    End Sub
+
+    ' J-054-57: the table screen's "Mensagem p/ Ponto de Produção" (its opener, with the table,
+    ' attendant and register): the kitchen chosen, a message sent; the kitchen printer's slip is in
+    ' the spool with the point, the table and the text
+    <Fact>
+    Public Sub MensagemImpressaNaCozinha()
+        Dim spool = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/Spool")
+        Dim antes = IO.Directory.GetFiles(spool)
+        Dim mensagens = Tela.Abre(Of FRM_Envio_MSG_Ponto_Producao)(Sub() FuncoesDados.TelaMsgPontoProducao(Origem, "ADMINISTRADOR", Caixa),
+            Sub(t)
+                Dim lista = CType(Membro(t, "ListViewImpressoras"), ListView)
+                lista.Items(lista.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "COZINHA").Index).Selected = True
+                CType(Membro(t, "txtMsg"), Control).Text = "TESTE SEM CEBOLA NA MESA"
+                t.GetType().GetMethod("btnEnviar_Touch_Click", Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                Application.DoEvents()
+            End Sub)
+        Assert.Contains("Mensagem enviada com sucesso.", mensagens)
+        Dim impressos = IO.Directory.GetFiles(spool).Except(antes).ToList()
+        Assert.True(impressos.Count = 1, String.Join(" / ", mensagens))
+        Dim texto = IO.File.ReadAllText(impressos(0), Text.Encoding.Default)
+        Assert.Contains("COZINHA", texto)
+        Assert.Contains("MESA: " & Origem, texto)
+        Assert.Contains("TESTE SEM CEBOLA NA MESA", texto)
+    End Sub
+
+    ' a message with no production point chosen is refused with its message, and nothing is printed
+    <Fact>
+    Public Sub MensagemSemPontoRecusada()
+        Dim spool = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/Spool")
+        Dim antes = IO.Directory.GetFiles(spool)
+        Dim mensagens = Tela.Abre(Of FRM_Envio_MSG_Ponto_Producao)(Sub() FuncoesDados.TelaMsgPontoProducao(Origem, "ADMINISTRADOR", Caixa),
+            Sub(t)
+                CType(Membro(t, "ListViewImpressoras"), ListView).SelectedItems.Clear()
+                CType(Membro(t, "txtMsg"), Control).Text = "TESTE"
+                t.GetType().GetMethod("btnEnviar_Touch_Click", Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                Application.DoEvents()
+            End Sub)
+        Assert.Equal({"Selecione um ponto de produção."}, mensagens)
+        Assert.Empty(IO.Directory.GetFiles(spool).Except(antes))
+    End Sub
+
+    ' J-054-52: the counter sale's Operações ▸ Identifica Consumidor before the receipt opens (a
+    ' till with its ECF): an invalid CPF is refused with its message, a valid one identifies the
+    ' consumer of the sale
+    <Fact>
+    Public Sub BalcaoIdentificaConsumidor()
+        Pdv()
+        ComCLS.FrmVenda = "Balcão"
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.OfType(Of FRM_Cadastro_Cliente_ECFNFD)().Where(Function(x) x.Visible).ToList()
+                                         relogio.Stop()
+                                         Dim continua = Sub() f.GetType().GetMethod("btnMenu_Continua_ItemClick", Flags).Invoke(f, {Nothing, Nothing})
+                                         CType(Membro(f, "txtCPF"), Control).Text = "12345678900"
+                                         continua()
+                                         CType(Membro(f, "txtCPF"), Control).Text = "52998224725"
+                                         continua()
+                                         If f.Visible Then f.Close()
+                                     Next
+                                 End Sub
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
+            Sub(t)
+                Try
+                    ComCLS.UsandoECF = True
+                    relogio.Start()
+                    Tela.Clica(t, "btnMenuConsumidorIdentifica")
+                Finally
+                    relogio.Dispose()
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Assert.Contains("CPF Inválido. Verifique os valores digitados!", mensagens)
+        Assert.Equal("52998224725", FuncoesDados.ClienteEcfNfe.CPF)
+    End Sub
+
+    ' J-054-50: the selector's "Contingência" (the counter sale in emergency mode): both products
+    ' sold are the counter's items in [Movimentação]; extra change, not offered in emergency mode,
+    ' is refused with its message
+    <Fact>
+    Public Sub ContingenciaVendeERecusaTrocoExtra()
+        Pdv()
+        ComCLS.FrmVenda = "Contingência"
+        ' the manual-invoice pad the configuration numbers (its last number), whose next number the
+        ' emergency sale takes, confirmed on its screen
+        Dim bnf = Ambiente.Consulta("SELECT ISNULL([Numero Fim BNF], 0), ISNULL([Serie BNF], ''), ISNULL([Subserie BNF], ''), (SELECT ISNULL(MAX([Nº BNF Atual]), 0) FROM [Nº BNF Atual]) FROM [Configurações Geral]").Rows(0)
+        Ambiente.Consulta("UPDATE [Configurações Geral] SET [Numero Fim BNF] = 999999999, [Serie BNF] = 'D', [Subserie BNF] = '1'")
+        Dim nota As String = ""
+        Dim notas As New List(Of Form)
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.OfType(Of FRM_Nota_Fiscal_Identificacao)().Where(Function(x) x.Visible AndAlso CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(x))).ToList()
+                                         relogio.Stop()
+                                         nota = CType(Membro(f, "txtNumeroBNF"), Control).Text
+                                         notas.Add(f)
+                                         Tela.Clica(f, "btnMenuOk")
+                                         relogio.Start()
+                                     Next
+                                 End Sub
+        Dim contingencia As Boolean
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, True),
+            Sub(t)
+                Try
+                    relogio.Start()
+                    contingencia = t.ModoContingencia
+                    For Each p In {Produto1, Produto2}
+                        CType(Membro(t, "txtInputDado"), Control).Text = CStr(p)
+                        t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
+                        t.AnalisaEnter(False)
+                        Application.DoEvents()
+                        t.AnalisaEnter(False)
+                        Application.DoEvents()
+                    Next
+                    Tela.Clica(t, "btnMenuTroco_Extra")
+                Finally
+                    relogio.Dispose()
+                    ' the pad's screens, which their opener leaves undisposed, disposed on this thread
+                    notas.ForEach(Sub(f) f.Dispose())
+                    Ambiente.Consulta("UPDATE [Configurações Geral] SET [Numero Fim BNF] = " & CInt(bnf(0)) & ", [Serie BNF] = NULLIF('" & CStr(bnf(1)) & "', ''), [Subserie BNF] = NULLIF('" & CStr(bnf(2)) & "', ''); DELETE FROM [Nº BNF Atual] WHERE [Nº BNF Atual] > " & CLng(bnf(3)))
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Assert.True(contingencia)
+        Assert.True(nota <> "", String.Join(" / ", mensagens))
+        Assert.Contains("Operação não disponível para o modo emergencial!", mensagens)
+        Dim movimento = Ambiente.Consulta("SELECT [Código Produto] FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")")
+        Assert.True(movimento.Rows.Count = 2, String.Join(" / ", mensagens))
+    End Sub
+
+End Class
