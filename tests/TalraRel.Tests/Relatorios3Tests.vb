@@ -1,0 +1,193 @@
+Imports System.Windows.Forms
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
+
+''' <summary>
+''' The rest of the reports of Relatórios ▸ Descritivos (J-054-124..148), opened from FRM_Relatorios by
+''' their number as RelatoriosTests does, behind the licence check, on rows each test seeds.
+''' </summary>
+Public Class Relatorios3Tests
+    Implements IDisposable
+
+    Private Const Dia As String = "2026-11-05"
+
+    Public Sub New()
+        Tela.Retaguarda()
+        Licenca_Multilojas = False
+        Limpa()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Licenca_Multilojas = False
+        Configuracoes.Config.Config_Geral_Sodexho = False
+        Limpa()
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Observações] WHERE [Observação] LIKE 'TESTE REL3%'")
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Nome Produto] LIKE 'TESTE REL3%'")
+        Ambiente.Consulta("DELETE FROM [Estoque Auxiliar] WHERE [Nome Produto] LIKE 'TESTE REL3%'")
+        Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Nome Funcionário] LIKE 'TESTE REL3%'")
+        Ambiente.Consulta("DELETE FROM [PRODUTO_NUMIDENT] WHERE [Código Produto] = 993378")
+        Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE REL3%'")
+        Ambiente.Consulta("DELETE FROM [Caixa] WHERE [Nº Caixa] = 9333")
+        Ambiente.Consulta("DELETE FROM [IntegracaoPedidosOnline] WHERE [NomeIntegracao] LIKE 'TESTE REL3%'")
+    End Sub
+
+    ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
+    Private Shared Function AbreRelatorio(Of T As Form)(ByVal numero As String, ByVal passos As Action(Of T)) As List(Of String)
+        Return Tela.Abre(Of T)(
+            Sub()
+                Dim lista As New FRM_Relatorios
+                lista.Show()
+                Try
+                    Dim grade = CType(Tela.Membro(lista, "GridView2"), GridView)
+                    grade.FocusedRowHandle = Enumerable.Range(0, grade.DataRowCount).First(Function(i) grade.GetRowCellDisplayText(i, "Numero Relatorio") = numero)
+                    Tela.Clica(lista, "btnMenuOperacoesSeleciona")
+                Finally
+                    lista.Close()
+                End Try
+            End Sub, passos)
+    End Function
+
+    ''' <summary>Sets the screen's period, when it has one, and presses its filter button.</summary>
+    Private Shared Sub Filtra(ByVal t As Form, ByVal inicio As Date, ByVal fim As Date, Optional ByVal botao As String = "btFiltrar")
+        If t.GetType().GetProperty("txtDataInicio", Tela.Flags) IsNot Nothing Then
+            CType(Tela.Membro(t, "txtDataInicio"), DevExpress.XtraEditors.DateEdit).DateTime = inicio
+            CType(Tela.Membro(t, "txtDataFim"), DevExpress.XtraEditors.DateEdit).DateTime = fim
+        End If
+        CType(Tela.Membro(t, botao), Control).GetType().GetMethod("PerformClick").Invoke(Tela.Membro(t, botao), Nothing)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The rows of the grid whose <paramref name="campo"/> is <paramref name="valor"/>.</summary>
+    Private Shared Function Linhas(ByVal t As Form, ByVal grade As String, ByVal campo As String, ByVal valor As String) As List(Of Integer)
+        Dim vista = CType(Tela.Membro(t, grade), GridView)
+        Return Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellDisplayText(i, campo)) = valor).ToList()
+    End Function
+
+    Private Shared Function Valor(ByVal t As Form, ByVal grade As String, ByVal linha As Integer, ByVal campo As String) As Object
+        Return CType(Tela.Membro(t, grade), GridView).GetRowCellValue(linha, campo)
+    End Function
+
+    ' J-054-135 report 26, Lista de Observações: each note of the register with its subgroup
+    <Fact>
+    Public Sub Relatorio26Observacoes()
+        Ambiente.Consulta("INSERT INTO [Observações] ([Código Observação], [Observação], [Subgrupo]) VALUES (99326, 'TESTE REL3 SEM CEBOLA', 'LANCHES')")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioObservacoes)("26",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView1", "Observação", "TESTE REL3 SEM CEBOLA")
+                Assert.Single(l)
+                Assert.Equal(99326, CInt(Valor(t, "GridView1", l(0), "Código Observação")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-135 report 47, Estoque Auxiliar de Produtos: a product's main stock, and its total with
+    ' what its auxiliary stock rooms hold
+    <Fact>
+    Public Sub Relatorio47EstoqueAuxiliar()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade], [Quantidade Estoque]) VALUES (993347, 1, 'TESTE REL3 ARROZ', 'KG', 5)")
+        Ambiente.Consulta("INSERT INTO [Estoque Auxiliar] ([Código Estoque], [Código Produto], [Loja], [Nome Produto], [Quantidade Estoque]) VALUES (9347, 993347, 1, 'TESTE REL3 ARROZ', 3)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Estoque_Auxiliar)("47",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL3 ARROZ")
+                Assert.Single(l)
+                Assert.Equal(5D, CDec(Valor(t, "GridView2", l(0), "PRINCIPAL")))
+                Assert.Equal(8D, CDec(Valor(t, "GridView2", l(0), "TOTAL")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-141 report 60, Listagem de Funcionários: the store's employees with sector, role and phone
+    <Fact>
+    Public Sub Relatorio60Funcionarios()
+        Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Loja], [Setor], [Cargo], [Telefone]) VALUES (99360, 'TESTE REL3 COZINHEIRO', 1, 'COZINHA', 'CHEF', '5550360')")
+        Dim mensagens = AbreRelatorio(Of FRM_Listagem_Funcionario)("60",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView1", "Nome Funcionário", "TESTE REL3 COZINHEIRO")
+                Assert.Single(l)
+                Assert.Equal("CHEF", CStr(Valor(t, "GridView1", l(0), "Cargo")))
+                Assert.Equal("5550360", CStr(Valor(t, "GridView1", l(0), "Telefone")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-137 report 78, Listagem de Itens com Número de Identificação: the store's numbered items
+    ' with their product and status
+    <Fact>
+    Public Sub Relatorio78ItensComNumeroDeIdentificacao()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto]) VALUES (993378, 1, 'TESTE REL3 CHOPEIRA')")
+        Ambiente.Consulta("INSERT INTO [PRODUTO_NUMIDENT] ([Código Produto], [COD_STATUS], [Loja], [COD_IDENT], [DT_ATUALIZACAO]) VALUES (993378, 3, 1, 937801, '" & Dia & "')")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_ListageNumeroIDentificacao)("78",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView1", "cod_ident", "937801")
+                Assert.Single(l)
+                Assert.Equal("TESTE REL3 CHOPEIRA", CStr(Valor(t, "GridView1", l(0), "Nome Produto")))
+                Assert.Equal("MANUTENÇÃO", CStr(Valor(t, "GridView1", l(0), "DES_STATUS")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-124 report 7, Venda de Produtos por Terminal: the quantity of a product sold in the period
+    ' on the store's terminals, summed; not what a till (terminal 32 and above) rang up
+    <Fact>
+    Public Sub Relatorio7VendasPorTerminal()
+        For Each venda In {"5, 2", "6, 1", "40, 3"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Grupo], [SubGrupo], [Loja], [Data Caixa], [Composição], [Preço], [Nº Terminal], [Quantidade]) VALUES (993307, 'TESTE REL3 PASTEL', 'SALGADOS', 'FRITOS', 1, '" & Dia & "', 0, 4, " & venda & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutosVendidosTerminais)("7",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL3 PASTEL")
+                Assert.Single(l)
+                Assert.Equal(3D, CDec(Valor(t, "GridView2", l(0), "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-124 report 30, Venda por Setor: the day's sales by sector (counter, card, table, delivery)
+    ' and their total
+    <Fact>
+    Public Sub Relatorio30VendasPorSetor()
+        Const Dia30 As String = "2027-03-13"
+        For Each venda In {"'MESA', 2", "'MESA', 1", "'BALCÃO', 4"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Loja], [Data Caixa], [Composição], [Preço], [Setor], [Quantidade]) VALUES (993330, 'TESTE REL3 ESFIHA', 1, '" & Dia30 & "', 0, 5, " & venda & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutosSetor)("30",
+            Sub(t)
+                Filtra(t, CDate(Dia30), CDate(Dia30))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Assert.Equal(1, vista.DataRowCount)
+                Assert.Equal(15D, CDec(vista.GetRowCellValue(0, "MESA")))
+                Assert.Equal(20D, CDec(vista.GetRowCellValue(0, "BALCÃO")))
+                Assert.Equal(35D, CDec(vista.GetRowCellValue(0, "Total")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-143 report 91, Pedidos Online: the period's receipts of an online-order integration with
+    ' its name and commission on the total; not a receipt of the till that came from no integration
+    <Fact>
+    Public Sub Relatorio91PedidosOnline()
+        Ambiente.Consulta("INSERT INTO [IntegracaoPedidosOnline] ([NomeIntegracao], [CodigoIntegracao], [Loja], [Comissao]) VALUES ('TESTE REL3 APP', 9391, 1, 12)")
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [COO], [Valor Total], [Sangria], [Repique], [CodigoExterno], [PagoOnline], [CodigoIntegracao], [nome_cliente_balcao]) VALUES (1, '" & Dia & "', 9333, 93391, 391, 50, 0, 0, 'X-9391', 1, 9391, 'TESTE REL3 JOAO')")
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [COO], [Valor Total], [Sangria], [Repique]) VALUES (1, '" & Dia & "', 9333, 93392, 392, 20, 0, 0)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Pedidos_Online)("91",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "CodigoExterno", "X-9391")
+                Assert.Single(l)
+                Assert.Equal("TESTE REL3 APP", CStr(Valor(t, "GridView2", l(0), "NomeIntegracao")))
+                Assert.Equal("TESTE REL3 JOAO", CStr(Valor(t, "GridView2", l(0), "Nome Cliente")))
+                Assert.Equal(50D, CDec(Valor(t, "GridView2", l(0), "ValorTotal")))
+                Assert.Equal(6D, CDec(Valor(t, "GridView2", l(0), "ComissaoPedidosOnline")))
+                Assert.Empty(Linhas(t, "GridView2", "Nº Cupom", "93392"))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+End Class
