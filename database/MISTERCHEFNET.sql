@@ -14450,9 +14450,17 @@ GO
 CREATE PROCEDURE [Proc_Rel_91_PedidosOnline]
 @SelecaoEstadoInicio varchar(255) = NULL,
 @SelecaoEstadoFim varchar(255) = NULL,
-@Loja int = NULL
+@Loja varchar(4000) = NULL
 AS
-SELECT * FROM [pedido] WHERE (@Loja IS NULL OR [Loja] = @Loja) AND [Data Movimento ECF] BETWEEN @SelecaoEstadoInicio AND @SelecaoEstadoFim
+-- the online orders of the period (receipts with their integration) in the stores of @Loja (the screen's list, e.g. 1,2),
+-- with the integration's name and its commission on the order's total
+SELECT C.[Data Caixa], C.[COO], C.[Nº Cupom], ISNULL(CL.[Nome Cliente], C.[nome_cliente_balcao]) AS [Nome Cliente], I.[NomeIntegracao],
+  C.[CodigoExterno], C.[PagoOnline], C.[Valor Total] AS [ValorTotal], C.[Valor Total] * ISNULL(I.[Comissao], 0) / 100 AS [ComissaoPedidosOnline], C.[Loja]
+FROM [Caixa] C INNER JOIN [IntegracaoPedidosOnline] I ON I.[CodigoIntegracao] = C.[CodigoIntegracao] AND I.[Loja] = C.[Loja]
+LEFT JOIN [Clientes] CL ON CL.[Código Cliente] = C.[Código Cliente] AND CL.[Loja] = C.[Loja]
+WHERE C.[Data Caixa] >= @SelecaoEstadoInicio AND C.[Data Caixa] < DATEADD(day, 1, CONVERT(datetime, @SelecaoEstadoFim))
+  AND (@Loja IS NULL OR ',' + @Loja + ',' LIKE '%,' + CONVERT(varchar(10), C.[Loja]) + ',%')
+ORDER BY C.[Data Caixa], C.[Nº Cupom]
 GO
 CREATE PROCEDURE [Procura_Cartoes_Pagos_Carrega_Grade]
 AS
