@@ -31,6 +31,7 @@ Public Class Relatorios3Tests
         Ambiente.Consulta("DELETE FROM [PRODUTO_NUMIDENT] WHERE [Código Produto] = 993378")
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE REL3%'")
         Ambiente.Consulta("DELETE FROM [Caixa] WHERE [Nº Caixa] = 9333")
+        Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE REL3%'")
         Ambiente.Consulta("DELETE FROM [IntegracaoPedidosOnline] WHERE [NomeIntegracao] LIKE 'TESTE REL3%'")
     End Sub
 
@@ -187,6 +188,42 @@ Public Class Relatorios3Tests
                 Assert.Equal(50D, CDec(Valor(t, "GridView2", l(0), "ValorTotal")))
                 Assert.Equal(6D, CDec(Valor(t, "GridView2", l(0), "ComissaoPedidosOnline")))
                 Assert.Empty(Linhas(t, "GridView2", "Nº Cupom", "93392"))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-127 report 4, Resumo do Movimento: the period's product sales by group, without their
+    ' parts, in the summary's groups section
+    <Fact>
+    Public Sub Relatorio4ResumoDoMovimento()
+        For Each venda In {"2, 0", "1, 0", "4, 1"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Grupo], [Loja], [Data Caixa], [Preço], [Quantidade], [Composição]) VALUES (993304, 'TESTE REL3 MISTO', 'TESTE REL3 LANCHES', 1, '" & Dia & "', 7.5, " & venda & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioResumoMovimento)("4",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Descrição", "TESTE REL3 LANCHES")
+                Assert.Single(l)
+                Assert.Equal("4.GRUPOS DE PRODUTOS", CStr(Valor(t, "GridView2", l(0), "Tipo")))
+                Assert.Equal(22.5D, CDec(Valor(t, "GridView2", l(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-136 report 29, Consumo de Clientes: what a customer consumed in the period, summed
+    <Fact>
+    Public Sub Relatorio29ConsumoDeClientes()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone]) VALUES (993329, 1, 'TESTE REL3 MARIA', '5550329')")
+        For Each venda In {"2, 6", "1, 8"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Loja], [Data Caixa], [Composição], [Código Cliente], [Loja Cliente], [Quantidade], [Preço]) VALUES (993329, 'TESTE REL3 TAPIOCA', 1, '" & Dia & "', 0, 993329, 1, " & venda & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioConsumoClientes)("29",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView1", "Nome Cliente", "TESTE REL3 MARIA")
+                Assert.Single(l)
+                Assert.Equal(20D, CDec(Valor(t, "GridView1", l(0), "Valor")))
+                Assert.Equal("5550329", CStr(Valor(t, "GridView1", l(0), "Telefone")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
