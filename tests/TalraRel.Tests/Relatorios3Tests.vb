@@ -32,6 +32,9 @@ Public Class Relatorios3Tests
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE REL3%'")
         Ambiente.Consulta("DELETE FROM [Caixa] WHERE [Nº Caixa] = 9333")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE REL3%'")
+        Ambiente.Consulta("DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = 993328")
+        Ambiente.Consulta("DELETE FROM [Plano de Contas] WHERE [Nome Conta] LIKE 'TESTE REL3%'")
+        Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] LIKE 'TESTE REL3%'")
         Ambiente.Consulta("DELETE FROM [IntegracaoPedidosOnline] WHERE [NomeIntegracao] LIKE 'TESTE REL3%'")
     End Sub
 
@@ -224,6 +227,49 @@ Public Class Relatorios3Tests
                 Assert.Single(l)
                 Assert.Equal(20D, CDec(Valor(t, "GridView1", l(0), "Valor")))
                 Assert.Equal("5550329", CStr(Valor(t, "GridView1", l(0), "Telefone")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-136 report 28, Contas Assinadas: a customer's signed-tab account in the period, detailed:
+    ' its balance brought forward, its credits and its debits
+    <Fact>
+    Public Sub Relatorio28ContasAssinadas()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone]) VALUES (993328, 1, 'TESTE REL3 JOSE', '5550328')")
+        For Each movimento In {"93281, 30, 0", "93282, 0, 12"}
+            Ambiente.Consulta("INSERT INTO [Conta Corrente Assinada] ([Loja], [Loja Cliente], [Código Cliente], [Data Caixa], [Deletado], [N Controle], [Entrada], [Saida]) VALUES (1, 1, 993328, '" & Dia & "', 0, " & movimento & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioCortesiasAssinadas)("28",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim l = Linhas(t, "GridView1", "Nome Cliente", "TESTE REL3 JOSE")
+                Dim movimentos = l.ToDictionary(Function(i) CStr(vista.GetRowCellValue(i, "Movimento")), Function(i) vista.GetRowCellValue(i, "Valor Total"))
+                Assert.Equal(30D, CDec(movimentos("CREDITO")))
+                Assert.Equal(-12D, CDec(movimentos("DEBITO")))
+                Assert.True(movimentos.ContainsKey("SALDO ANTERIOR"))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-128 report 70, DRE: the bills paid in the year under a level-2 account of a DRE group,
+    ' month by month, with the year's total; not an unpaid one
+    <Fact>
+    Public Sub Relatorio70DRE()
+        Ambiente.Consulta("INSERT INTO [Plano de Contas] ([Nome Conta], [Código Conta], [Grupo DRE], [Número Plano]) VALUES ('TESTE REL3 ENERGIA', 99370, 'DESPESAS FIXAS', 2)")
+        For Each conta In {"93370, 80, 1, '2026-11-05'", "93371, 20, 1, '2026-03-05'", "93372, 40, 0, NULL"}
+            Ambiente.Consulta("INSERT INTO [Contas a Pagar] ([N Controle], [Valor], [Pagamento], [Data Pagamento], [Data Vencimento], [Loja], [Credor], [Plano de Contas2], [Deletado]) VALUES (" & conta & ", '2026-11-05', 1, 'TESTE REL3 LUZ E FORCA', 'TESTE REL3 ENERGIA', 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_DRE)("70",
+            Sub(t)
+                CType(Tela.Membro(t, "cbAno"), NumericUpDown).Value = 2026
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Descrição", "TESTE REL3 ENERGIA")
+                Assert.Single(l)
+                Assert.Equal("DESPESAS FIXAS", CStr(Valor(t, "GridView2", l(0), "Grupo DRE")))
+                Assert.Equal(80D, CDec(Valor(t, "GridView2", l(0), "Nov")))
+                Assert.Equal(20D, CDec(Valor(t, "GridView2", l(0), "Mar")))
+                Assert.Equal(100D, CDec(Valor(t, "GridView2", l(0), "Ano")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
