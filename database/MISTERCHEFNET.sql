@@ -7275,8 +7275,12 @@ AS
 INSERT INTO [Caixa XML Enviado] ([Data], [Weekly], [Loja]) VALUES (@Envio, @Weekly, @Loja)
 GO
 CREATE PROCEDURE [CaixasemUso_Select]
+@Loja int = NULL,
+@Data datetime = NULL
 AS
-SELECT [Nome Caixa], [Numero Caixa], [Data Caixa], [Em Processo], [Loja] FROM [Caixas em Uso] ORDER BY [Numero Caixa]
+-- the tills in use; the safe-movement report asks for those of one store opened on or before its day
+SELECT [Nome Caixa], [Numero Caixa], [Data Caixa], [Em Processo], [Loja] FROM [Caixas em Uso]
+WHERE (@Loja IS NULL OR [Loja] = @Loja) AND (@Data IS NULL OR [Data Caixa] <= @Data) ORDER BY [Numero Caixa]
 GO
 CREATE PROCEDURE [Carrega_CFOP]
 @Interestadual bit = 0,
