@@ -35,6 +35,9 @@ Public Class Relatorios3Tests
         Ambiente.Consulta("DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = 993328")
         Ambiente.Consulta("DELETE FROM [Plano de Contas] WHERE [Nome Conta] LIKE 'TESTE REL3%'")
         Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] LIKE 'TESTE REL3%'")
+        Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Código Conta] = 9310")
+        Ambiente.Consulta("DELETE FROM [Livro Caixa] WHERE [Código Conta] = 9310")
+        Ambiente.Consulta("DELETE FROM [Pontos Franquia] WHERE [Nome Motivo] LIKE 'TESTE REL3%'")
         Ambiente.Consulta("DELETE FROM [IntegracaoPedidosOnline] WHERE [NomeIntegracao] LIKE 'TESTE REL3%'")
     End Sub
 
@@ -270,6 +273,90 @@ Public Class Relatorios3Tests
                 Assert.Equal(80D, CDec(Valor(t, "GridView2", l(0), "Nov")))
                 Assert.Equal(20D, CDec(Valor(t, "GridView2", l(0), "Mar")))
                 Assert.Equal(100D, CDec(Valor(t, "GridView2", l(0), "Ano")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-136 report 33, Consumo de Clientes por Produto: the product typed by its code (Enter finds
+    ' its name), then who consumed it in the period, how much and for what value
+    <Fact>
+    Public Sub Relatorio33ConsumoPorProduto()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Preço]) VALUES (993333, 1, 'TESTE REL3 CUSCUZ', 5)")
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone]) VALUES (993333, 1, 'TESTE REL3 ANA', '5550333')")
+        For Each venda In {"993333, 2", "993333, 1", "993334, 4"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Loja], [Data Caixa], [Composição], [Código Cliente], [Loja Cliente], [Preço], [Quantidade]) VALUES (" & venda.Split(","c)(0) & ", 'TESTE REL3 CUSCUZ', 1, '" & Dia & "', 0, 993333, 1, 5," & venda.Split(","c)(1) & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Consumo_Clientes_Produto)("33",
+            Sub(t)
+                CType(Tela.Membro(t, "txtCodigo"), Control).Text = "993333"
+                t.GetType().GetMethod("EnterCodigo", Tela.Flags).Invoke(t, Nothing)
+                Assert.Equal("TESTE REL3 CUSCUZ", CType(Tela.Membro(t, "txtNomeProduto"), Control).Text)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView1", "Nome Cliente", "TESTE REL3 ANA")
+                Assert.Single(l)
+                Assert.Equal(3D, CDec(Valor(t, "GridView1", l(0), "Quantidade")))
+                Assert.Equal(15D, CDec(Valor(t, "GridView1", l(0), "Valor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-129 report 10, Movimentação Financeira: the chosen account's entries of the period in the
+    ' cash book, with what came in and went out; not a deleted entry
+    <Fact>
+    Public Sub Relatorio10MovimentacaoFinanceira()
+        Ambiente.Consulta("INSERT INTO [Contas Financeiras] ([Código Conta], [Loja], [Nome Conta]) VALUES (9310, 1, 'TESTE REL3 BANCO')")
+        For Each lancamento In {"93101, 100, 0, 'TESTE REL3 DEPOSITO', 0", "93102, 0, 35, 'TESTE REL3 TARIFA', 0", "93103, 0, 50, 'TESTE REL3 ESTORNO', 1"}
+            Ambiente.Consulta("INSERT INTO [Livro Caixa] ([Código Conta], [Loja], [Data Lançamento], [Controle], [Entrada], [Saida], [Histórico1], [Deletado], [Compensado], [Cheque], [Fornecedor], [Número Documento], [Saldo]) VALUES (9310, 1, '" & Dia & " 10:00', " & lancamento & ", 0, '', '', '', 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Movimentacao_Financeira)("10",
+            Sub(t)
+                CType(Tela.Membro(t, "cbConta"), ComboBox).SelectedValue = 9310
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim historicos = Enumerable.Range(0, vista.DataRowCount).Select(Function(i) CStr(vista.GetRowCellValue(i, "Histórico1"))).Where(Function(h) h IsNot Nothing AndAlso h.StartsWith("TESTE REL3")).ToList()
+                Assert.Equal({"TESTE REL3 DEPOSITO", "TESTE REL3 TARIFA"}, historicos)
+                Dim deposito = Linhas(t, "GridView2", "Histórico1", "TESTE REL3 DEPOSITO").Single()
+                Assert.Equal(100D, CDec(Valor(t, "GridView2", deposito, "Entrada")))
+                Assert.Equal(35D, CDec(Valor(t, "GridView2", Linhas(t, "GridView2", "Histórico1", "TESTE REL3 TARIFA").Single(), "Saida")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-130 report 34, Listagem de Pontos por Franquia (listed with the multi-store licence): the
+    ' points the ticked store got in the period, with their reason
+    <Fact>
+    Public Sub Relatorio34PontosPorFranquia()
+        Licenca_Multilojas = True
+        Licenca_Multilojas_QTDE = 10
+        Ambiente.Consulta("INSERT INTO [Pontos Franquia] ([Código Loja], [Data Pontuação], [Data Lançamento], [Nome Motivo], [Quantidade Ponto]) VALUES (1, '" & Dia & "', '" & Dia & "', 'TESTE REL3 META DE VENDAS', 7)")
+        Dim mensagens = AbreRelatorio(Of FRM_Listagem_Pontos_Franquias)("34",
+            Sub(t)
+                Dim lojas = CType(Tela.Membro(t, "GridView5"), GridView)
+                lojas.SetRowCellValue(Enumerable.Range(0, lojas.DataRowCount).Single(Function(i) lojas.GetRowCellDisplayText(i, "Código Loja") = "1"), "Marcar", True)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView1", "Nome Motivo", "TESTE REL3 META DE VENDAS")
+                Assert.Single(l)
+                Assert.Equal(7D, CDec(Valor(t, "GridView1", l(0), "Quantidade Ponto")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-140 report 62, Refeição por Empresa (listed with the corporate-meals setting): the meals
+    ' of the period sold on account to a company's employees, summed by company and product
+    <Fact>
+    Public Sub Relatorio62RefeicaoPorEmpresa()
+        Configuracoes.Config.Config_Geral_Sodexho = True
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Nome Empresa]) VALUES (993362, 1, 'TESTE REL3 OPERARIO', 'TESTE REL3 METALURGICA')")
+        For Each quantidade In {"1", "2"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Loja], [Data Caixa], [Data/Hora Venda], [Composição], [Código Cliente], [Loja Cliente], [Preço], [Quantidade]) VALUES (993362, 'TESTE REL3 PRATO FEITO', 1, '" & Dia & "', '" & Dia & " 12:30', 0, 993362, 1, 18, " & quantidade & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Produto_Vendido_Empresa)("62",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Nome Empresa", "TESTE REL3 METALURGICA")
+                Assert.Single(l)
+                Assert.Equal("TESTE REL3 PRATO FEITO", CStr(Valor(t, "GridView2", l(0), "Nome Produto")))
+                Assert.Equal(3D, CDec(Valor(t, "GridView2", l(0), "Quantidade")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
