@@ -20,6 +20,7 @@ Public Class Relatorios3Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         Licenca_Multilojas = False
         Configuracoes.Config.Config_Geral_Sodexho = False
+        Configuracoes.Config.ConfigUsuarioCodigo = "1"
         Limpa()
     End Sub
 
@@ -38,6 +39,7 @@ Public Class Relatorios3Tests
         Ambiente.Consulta("DELETE FROM [Contas Financeiras] WHERE [Código Conta] = 9310")
         Ambiente.Consulta("DELETE FROM [Livro Caixa] WHERE [Código Conta] = 9310")
         Ambiente.Consulta("DELETE FROM [Pontos Franquia] WHERE [Nome Motivo] LIKE 'TESTE REL3%'")
+        Ambiente.Consulta("DELETE FROM [Mensagens de Erro] WHERE [Formulário] LIKE 'TESTE REL3%'")
         Ambiente.Consulta("DELETE FROM [IntegracaoPedidosOnline] WHERE [NomeIntegracao] LIKE 'TESTE REL3%'")
     End Sub
 
@@ -357,6 +359,21 @@ Public Class Relatorios3Tests
                 Assert.Single(l)
                 Assert.Equal("TESTE REL3 PRATO FEITO", CStr(Valor(t, "GridView2", l(0), "Nome Produto")))
                 Assert.Equal(3D, CDec(Valor(t, "GridView2", l(0), "Quantidade")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-144 report 11, Relatório de Erros (listed for user 9999 only): the error log as the
+    ' suite's own error routine writes it
+    <Fact>
+    Public Sub Relatorio11ErrosDoSistema()
+        Configuracoes.Config.ConfigUsuarioCodigo = "9999"
+        Ambiente.Consulta("EXEC [Inserir_Msg_Erro] '" & Dia & " 09:30', '32', 'TESTE REL3 FALHA DE IMPRESSAO', 'TESTE REL3 TELA', '', 'TESTE REL3.EXE', '1', 'TESTE'")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatoriodeErros)("11",
+            Sub(t)
+                Dim l = Linhas(t, "GridView2", "Erro", "TESTE REL3 FALHA DE IMPRESSAO")
+                Assert.Single(l)
+                Assert.Equal("TESTE REL3 TELA", CStr(Valor(t, "GridView2", l(0), "Formulário")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
