@@ -40,6 +40,7 @@ Public Class Relatorios3Tests
         Ambiente.Consulta("DELETE FROM [Livro Caixa] WHERE [Código Conta] = 9310")
         Ambiente.Consulta("DELETE FROM [Pontos Franquia] WHERE [Nome Motivo] LIKE 'TESTE REL3%'")
         Ambiente.Consulta("DELETE FROM [Mensagens de Erro] WHERE [Formulário] LIKE 'TESTE REL3%'")
+        Ambiente.Consulta("DELETE FROM [Folha_Inventario] WHERE [Código Produto] = 993376")
         Ambiente.Consulta("DELETE FROM [IntegracaoPedidosOnline] WHERE [NomeIntegracao] LIKE 'TESTE REL3%'")
     End Sub
 
@@ -374,6 +375,24 @@ Public Class Relatorios3Tests
                 Dim l = Linhas(t, "GridView2", "Erro", "TESTE REL3 FALHA DE IMPRESSAO")
                 Assert.Single(l)
                 Assert.Equal("TESTE REL3 TELA", CStr(Valor(t, "GridView2", l(0), "Formulário")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-135 report 76, Folha de Inventário: a product's opening balance, movements, count and the
+    ' count's adjustment over the period
+    <Fact>
+    Public Sub Relatorio76FolhaDeInventario()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade]) VALUES (993376, 1, 'TESTE REL3 ACUCAR', 'KG')")
+        Ambiente.Consulta("INSERT INTO [Folha_Inventario] ([data], [loja], [Código Produto], [inventariado], [preco], [preco_medio], [saldo_inicial], [entrada], [venda], [inventario]) VALUES ('" & Dia & "', 1, 993376, 1, 2, 2, 10, 5, 3, 11)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Folha_de_Inventario)("76",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL3 ACUCAR")
+                Assert.Single(l)
+                Assert.Equal(12D, CDec(Valor(t, "GridView2", l(0), "estoque_final")))
+                Assert.Equal(-1D, CDec(Valor(t, "GridView2", l(0), "ajuste")))
+                Assert.Equal(24D, CDec(Valor(t, "GridView2", l(0), "custo")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
