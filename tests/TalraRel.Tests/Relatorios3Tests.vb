@@ -41,6 +41,7 @@ Public Class Relatorios3Tests
         Ambiente.Consulta("DELETE FROM [Pontos Franquia] WHERE [Nome Motivo] LIKE 'TESTE REL3%'")
         Ambiente.Consulta("DELETE FROM [Mensagens de Erro] WHERE [Formulário] LIKE 'TESTE REL3%'")
         Ambiente.Consulta("DELETE FROM [Folha_Inventario] WHERE [Código Produto] = 993376")
+        Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Código Cliente] BETWEEN 993364 AND 993366")
         Ambiente.Consulta("DELETE FROM [IntegracaoPedidosOnline] WHERE [NomeIntegracao] LIKE 'TESTE REL3%'")
     End Sub
 
@@ -393,6 +394,29 @@ Public Class Relatorios3Tests
                 Assert.Equal(12D, CDec(Valor(t, "GridView2", l(0), "estoque_final")))
                 Assert.Equal(-1D, CDec(Valor(t, "GridView2", l(0), "ajuste")))
                 Assert.Equal(24D, CDec(Valor(t, "GridView2", l(0), "custo")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-140 report 64, Fluxo de Pessoas de 1/2 em 1/2 Hora (listed with the corporate-meals
+    ' setting): how many employees of a sector and kind bought in each half hour of the day
+    <Fact>
+    Public Sub Relatorio64FluxoDePessoas()
+        Const Dia64 As String = "2027-03-14"
+        Configuracoes.Config.Config_Geral_Sodexho = True
+        For Each venda In {"993364, '12:10'", "993365, '12:20'", "993366, '12:40'"}
+            Dim cliente = venda.Split(","c)(0)
+            Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Nome Setor Empresa], [Nome Tipo Funcionário]) VALUES (" & cliente & ", 1, 'TESTE REL3 FUNCIONARIO " & cliente & "', 'TESTE REL3 PRODUCAO', 'TESTE REL3 OPERARIO')")
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Loja], [Data Caixa], [Data Venda], [Data/Hora Venda], [Composição], [Código Cliente], [Loja Cliente], [Preço], [Quantidade]) VALUES (993364, 'TESTE REL3 MARMITA', 1, '" & Dia64 & "', '" & Dia64 & "', '" & Dia64 & " " & venda.Split(","c)(1).Trim().Trim("'"c) & "', 0, " & cliente & ", 1, 18, 1)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Fluxo_Pessoa)("64",
+            Sub(t)
+                Filtra(t, CDate(Dia64), CDate(Dia64))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Assert.Equal(1, vista.DataRowCount)
+                Assert.Equal(2, CInt(vista.GetRowCellValue(0, "12:00 a 12:30")))
+                Assert.Equal(1, CInt(vista.GetRowCellValue(0, "12:30 a 13:00")))
+                Assert.Equal(3, CInt(vista.GetRowCellValue(0, "Total do Dia")))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
