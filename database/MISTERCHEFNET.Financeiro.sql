@@ -40,7 +40,7 @@ CREATE PROCEDURE [Seleciona_Agencia_Conta]
 @CodigoConta int = NULL,
 @Loja int = NULL
 AS
-SELECT [Agencia], [Conta Corrente], [Nome Agencia] FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
+SELECT [Agencia], [Conta Corrente], [Nome Agencia], [Limite] FROM [Contas Financeiras] WHERE [Código Conta] = @CodigoConta AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Plano_Contas2_Inserir_Registro]
 @NomePlano1 varchar(100) = NULL,
