@@ -42,6 +42,7 @@ Public Class Relatorios3Tests
         Ambiente.Consulta("DELETE FROM [Mensagens de Erro] WHERE [Formulário] LIKE 'TESTE REL3%'")
         Ambiente.Consulta("DELETE FROM [Folha_Inventario] WHERE [Código Produto] = 993376")
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Código Cliente] BETWEEN 993364 AND 993366")
+        Ambiente.Consulta("DELETE FROM [Movimentação Cofre] WHERE [Numero Controle] = 9368")
         Ambiente.Consulta("DELETE FROM [IntegracaoPedidosOnline] WHERE [NomeIntegracao] LIKE 'TESTE REL3%'")
     End Sub
 
@@ -417,6 +418,21 @@ Public Class Relatorios3Tests
                 Assert.Equal(2, CInt(vista.GetRowCellValue(0, "12:00 a 12:30")))
                 Assert.Equal(1, CInt(vista.GetRowCellValue(0, "12:30 a 13:00")))
                 Assert.Equal(3, CInt(vista.GetRowCellValue(0, "Total do Dia")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' J-054-129 report 68, Movimentação de Cofre: the store's safe count of the day, with no till left
+    ' open on or before it
+    <Fact>
+    Public Sub Relatorio68MovimentoDeCofre()
+        Const Dia68 As String = "2001-01-02"
+        Ambiente.Consulta("INSERT INTO [Movimentação Cofre] ([Numero Controle], [Nº Loja], [Data Caixa], [Deletado], [Finalizado], [Campo 1.2]) VALUES (9368, 1, '" & Dia68 & "', 0, 0, 150)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Movimento_Cofre)("68",
+            Sub(t)
+                CType(Tela.Membro(t, "txtData"), DevExpress.XtraEditors.DateEdit).DateTime = CDate(Dia68)
+                Filtra(t, CDate(Dia68), CDate(Dia68))
+                Assert.Equal(150D, CDec(CType(Tela.Membro(t, "txtCampo1_2"), Control).Text))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
