@@ -3086,7 +3086,7 @@ CREATE TABLE [Estoque] (
 [Quantidade Venda] decimal(18,4) NULL,
 [Local] varchar(100) NULL,
 [Impressão] varchar(100) NULL,
-[Encomendado] bit NULL DEFAULT 0,
+[Encomendado] decimal(18,4) NULL DEFAULT 0,
 [Promo Preço] decimal(18,4) NULL,
 [Promo Habilitado] bit NULL DEFAULT 0,
 [Promo Data Inicio] datetime NULL,
@@ -13780,7 +13780,7 @@ CREATE PROCEDURE [Pedidos_Compras_Encomendado]
 @Loja int = NULL,
 @Quantidade decimal(18,4) = NULL
 AS
-UPDATE [Estoque] SET [Quantidade Pedido] = ISNULL([Quantidade Pedido], 0) + @Quantidade WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja
+UPDATE [Estoque] SET [Encomendado] = ISNULL([Encomendado], 0) + @Quantidade WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Pedidos_Compras_Entregues_Insert_01_30]
 @Pedido int = NULL,

@@ -1,0 +1,92 @@
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The purchasing and production jobs of the Produtos menu (J-054-108, 110), each opened as its
+''' menu item opens it, behind the licence check, on a supplier and products the test seeds
+''' (99331001.., supplier 99331).
+''' </summary>
+Public Class Estoque3Tests
+    Implements IDisposable
+
+    Private Const Fornecedor As String = "TESTE I31B DISTRIBUIDORA"
+    Private Const CodigoFornecedor As String = "99331"
+    Private Const Produto1 As String = "99331001"
+    Private Const Produto2 As String = "99331002"
+    Private Const Grupo As String = "TESTE I31B GRUPO"
+
+    Public Sub New()
+        Tela.Retaguarda()
+        Limpa()
+        Ambiente.Consulta("INSERT INTO [Fornecedores] ([Código Fornecedor], [Nome Fornecedor], [CGC], [Estado], [Inscrição Estadual]) VALUES (" & CodigoFornecedor & ", '" & Fornecedor & "', '11222333000181', 'SP', 'ISENTO')")
+        For Each p In {Produto1, Produto2}
+            Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Grupo], [Subgrupo], [Unidade], [Unidade Compra], [Dividido por], [Preço Compra], [Preço Venda], [Quantidade Estoque], [Quantidade Mínima], [Encomendado], [Produto Composto]) " &
+                              "VALUES (" & p & ", 1, 'TESTE I31B PRODUTO " & Right(p, 1) & "', '" & Grupo & "', 'TESTE I31B SUBGRUPO', 'UN', 'UN', 1, 2, 5, 4, 10, 0, 0)")
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Tela.Fim()
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Fornecedores] WHERE [Código Fornecedor] = " & CodigoFornecedor)
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
+        Ambiente.Consulta("DELETE FROM [Pedidos Compras] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
+        Ambiente.Consulta("DELETE FROM [Cotação de Preços] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
+    End Sub
+
+    ''' <summary>Closes the print previews and the printer choice (cancelled) the jobs show.</summary>
+    Private Shared Function FechaVisualizacoes() As Timer
+        Dim relogio As New Timer With {.Interval = 150}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) (x.GetType().Name = "PreviewForm" OrElse x.GetType().Name = "DialogForm") AndAlso x.Visible).ToList()
+                                         f.Close()
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Return relogio
+    End Function
+
+    ' J-054-108 Produtos ▸ Cotação e Pedidos de Compra: the group's products below their minimum
+    ' listed with the quantity to buy, priced by the seeded supplier and chosen as its winner,
+    ' become one purchase order for that supplier in [Pedidos Compras], on order in [Estoque]
+    <Fact>
+    Public Sub CotacaoViraPedidoDeCompra()
+        Dim visualizacoes = FechaVisualizacoes()
+        Dim mensagens = Tela.Abre(Of FRM_Cotacao_Preco)(
+            Sub()
+                Dim frm As New FRM_Cotacao_Preco
+                frm.CotacaoSimples = False
+                frm.ShowDialog()
+            End Sub,
+            Sub(t)
+                CType(Tela.Membro(t, "txtGrupo"), Control).Text = Grupo
+                CType(Tela.Membro(t, "Botao_Adicionar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Assert.Equal(2, grade.DataRowCount)
+                Assert.Equal(6D, CDec(grade.GetRowCellValue(0, "Sugestão")))
+                Dim combo As Object = Tela.Membro(t, "cbFornecedor1")
+                combo.SelectedValue = CInt(CodigoFornecedor)
+                CType(Tela.Membro(t, "chkFornecedor1"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                For i = 0 To grade.DataRowCount - 1
+                    grade.SetRowCellValue(i, "Fornecedor1", 3)
+                    grade.SetRowCellValue(i, "Fornecedor", CInt(CodigoFornecedor))
+                    grade.SetRowCellValue(i, "Entrega", Today.AddDays(7))
+                Next
+                Tela.Clica(t, "btnMenuOperacoesEncomendar")
+                ' the order closes the quotation and empties the screen, which Fim then closes
+                Assert.Equal(0, grade.DataRowCount)
+                Tela.Clica(t, "btnFim")
+            End Sub)
+        visualizacoes.Dispose()
+        Dim pedido = Ambiente.Consulta("SELECT [Nº Pedido], [Código Produto], [Quantidade Pedido], [Preço Compra], [Valor], [Fornecedor], [Código Fornecedor] FROM [Pedidos Compras] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") ORDER BY [Código Produto]")
+        Assert.Equal({"Confirma fechamento de cotação e encomenda para os fornecedores vencedores?"}, mensagens.Take(1).ToArray())
+        Assert.Equal(2, pedido.Rows.Count)
+        Assert.Equal(CInt(pedido.Rows(0)("Nº Pedido")), CInt(pedido.Rows(1)("Nº Pedido")))
+        Assert.Equal({6D, 6D}, pedido.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade Pedido"))).ToArray())
+        Assert.Equal(Fornecedor, CStr(pedido.Rows(0)("Fornecedor")))
+        Assert.Equal(6D, CDec(Ambiente.Consulta("SELECT [Encomendado] FROM [Estoque] WHERE [Código Produto] = " & Produto1 & " AND [Loja] = 1").Rows(0)(0)))
+    End Sub
+End Class
