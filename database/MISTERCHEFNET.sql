@@ -10110,8 +10110,12 @@ AS
 UPDATE [Estoque] SET [Quantidade] = @Quantidade WHERE [CodigoProduto] = @CodigoProduto AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Aumenta_Estoque]
+@CodigoProduto float = NULL,
+@Quantidade decimal(18,4) = NULL,
+@Loja int = NULL
 AS
-SELECT * FROM [Estoque]
+-- the product made (production) or back in store (loan) adds @Quantidade to its stock in the store
+UPDATE [Estoque] SET [Quantidade Estoque] = ISNULL([Quantidade Estoque], 0) + @Quantidade WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [Estoque_Auxiliar_Carrega_Grade]
 @Loja int = NULL

@@ -13,6 +13,7 @@ Public Class Estoque3Tests
     Private Const CodigoFornecedor As String = "99331"
     Private Const Produto1 As String = "99331001"
     Private Const Produto2 As String = "99331002"
+    Private Const Composto As String = "99331003"
     Private Const Grupo As String = "TESTE I31B GRUPO"
 
     Public Sub New()
@@ -34,6 +35,10 @@ Public Class Estoque3Tests
         Ambiente.Consulta("DELETE FROM [Fornecedores] WHERE [Código Fornecedor] = " & CodigoFornecedor)
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
         Ambiente.Consulta("DELETE FROM [Pedidos Compras] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Composto)
+        Ambiente.Consulta("DELETE FROM [Composições] WHERE [Código Composto] = " & Composto)
+        Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Código Produto] = " & Composto)
+        Ambiente.Consulta("DELETE FROM [HistoricoMovimentacaoEstoque] WHERE [CodigoProduto] IN (" & Produto1 & ", " & Composto & ")")
         Ambiente.Consulta("DELETE FROM [Cotação de Preços] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
     End Sub
 
@@ -88,5 +93,36 @@ Public Class Estoque3Tests
         Assert.Equal({6D, 6D}, pedido.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade Pedido"))).ToArray())
         Assert.Equal(Fornecedor, CStr(pedido.Rows(0)("Fornecedor")))
         Assert.Equal(6D, CDec(Ambiente.Consulta("SELECT [Encomendado] FROM [Estoque] WHERE [Código Produto] = " & Produto1 & " AND [Loja] = 1").Rows(0)(0)))
+    End Sub
+
+    ' J-054-110 Produtos ▸ Produção: three units of a processed composed product made raise its
+    ' stock by three and lower its component's by the two a unit takes, and the entry is listed
+    <Fact>
+    Public Sub ProducaoBaixaComponentesESomaComposto()
+        Ambiente.Consulta("UPDATE [Estoque] SET [Quantidade Estoque] = 20 WHERE [Código Produto] = " & Produto1)
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Grupo], [Subgrupo], [Unidade], [Unidade Compra], [Dividido por], [Preço Compra], [Preço Venda], [Quantidade Estoque], [Produto Composto], [Processado]) " &
+                          "VALUES (" & Composto & ", 1, 'TESTE I31B MOLHO', '" & Grupo & "', 'TESTE I31B SUBGRUPO', 'UN', 'UN', 1, 4, 10, 1, 1, 1)")
+        Ambiente.Consulta("INSERT INTO [Composições] ([Código Composto], [Código Composição], [Quantidade], [LOJA]) VALUES (" & Composto & ", " & Produto1 & ", 2, 1)")
+        Dim visualizacoes = FechaVisualizacoes()
+        Dim mensagens = Tela.Abre(Of FRM_Producao_Compostos)(
+            Sub()
+                Using frm As New FRM_Producao_Compostos
+                    frm.ShowDialog()
+                End Using
+            End Sub,
+            Sub(t)
+                Dim codigo = CType(Tela.Membro(t, "txtCodigoProduto"), Control)
+                codigo.Text = Composto
+                t.GetType().GetMethod("txtCodigoProduto_KeyDown", Tela.Flags).Invoke(t, {codigo, New KeyEventArgs(Keys.Enter)})
+                Dim quantidade = CType(Tela.Membro(t, "txtQtdeTransferencia"), Control)
+                quantidade.Text = "3"
+                t.GetType().GetMethod("txtQtdeTransferencia_KeyDown", Tela.Flags).Invoke(t, {quantidade, New KeyEventArgs(Keys.Enter)})
+                Tela.Clica(t, "btnMenuGravar")
+            End Sub)
+        visualizacoes.Dispose()
+        Assert.Contains("Produção salva com sucesso !", mensagens)
+        Dim estoque = Ambiente.Consulta("SELECT [Código Produto], [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Composto & ") AND [Loja] = 1 ORDER BY [Código Produto]")
+        Assert.Equal({14D, 4D}, estoque.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade Estoque"))).ToArray())
+        Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [Transferencia Estoques] WHERE [Código Produto] = " & Composto).Rows.Count)
     End Sub
 End Class
