@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The purchasing and production jobs of the Produtos menu (J-054-108, 110), each opened as its
+''' The purchasing, production and label jobs of the Produtos menu (J-054-108, 110, 115), each opened as its
 ''' menu item opens it, behind the licence check, on a supplier and products the test seeds
 ''' (99331001.., supplier 99331).
 ''' </summary>
@@ -124,5 +124,39 @@ Public Class Estoque3Tests
         Dim estoque = Ambiente.Consulta("SELECT [Código Produto], [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Composto & ") AND [Loja] = 1 ORDER BY [Código Produto]")
         Assert.Equal({14D, 4D}, estoque.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade Estoque"))).ToArray())
         Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [Transferencia Estoques] WHERE [Código Produto] = " & Composto).Rows.Count)
+    End Sub
+
+    ' J-054-115 Produtos ▸ Etiquetas de Código de Barras: a product's labels, found by its code,
+    ' go to the label printer's spool file with its name, price, bar code and count
+    <Fact>
+    Public Sub EtiquetasVaoParaImpressora()
+        Dim inicio = Now.AddSeconds(-1)
+        Dim mensagens = Tela.Abre(Of FRM_Etiqueta_Codigo_Barras)(
+            Sub()
+                Using frm As New FRM_Etiqueta_Codigo_Barras
+                    frm.ShowDialog()
+                End Using
+            End Sub,
+            Sub(t)
+                ' the screen closes only through Fim
+                Try
+                    Dim codigo = CType(Tela.Membro(t, "txtCodigoProduto"), Control)
+                    codigo.Text = Produto1
+                    t.GetType().GetMethod("txtCodigoProduto_KeyDown", Tela.Flags).Invoke(t, {codigo, New KeyEventArgs(Keys.Enter)})
+                    Dim linhas = CType(Tela.Membro(t, "txtQtdeLinhas"), Control)
+                    linhas.Text = "3"
+                    t.GetType().GetMethod("txtQtdeLinhas_KeyDown", Tela.Flags).Invoke(t, {linhas, New KeyEventArgs(Keys.Enter)})
+                    Assert.Equal(1, CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView).DataRowCount)
+                    Tela.Clica(t, "btnMenuImprimir")
+                Finally
+                    Tela.Clica(t, "btnFim")
+                End Try
+            End Sub)
+        Assert.Equal({"Impresso OK!" & vbCr & "Limpar a lista com os produtos?"}, mensagens.ToArray())
+        ' the label printer's spool file, written in the spool folder of this computer
+        Dim arquivo = New IO.DirectoryInfo("C:/Ms/Spool").GetFiles("*.txt").Where(Function(f) f.LastWriteTime >= inicio).OrderBy(Function(f) f.LastWriteTime).Last()
+        Dim texto = IO.File.ReadAllText(arquivo.FullName)
+        Assert.Contains("TESTE I31B PRODUTO 1", texto)
+        Assert.Contains("P3", texto)
     End Sub
 End Class
