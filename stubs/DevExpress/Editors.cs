@@ -613,7 +613,8 @@ namespace DevExpress.XtraEditors
             if (has) picker.Value = Clamp(v is DateTime d ? d : DateTime.Parse(Convert.ToString(v)));
             Format();
         }
-        static DateTime Clamp(DateTime d) => d < DateTimePicker.MinimumDateTime ? DateTimePicker.MinimumDateTime : d > DateTimePicker.MaximumDateTime ? DateTimePicker.MaximumDateTime : d;
+        // a time alone (a DateTime of year 1) keeps its time of day
+        static DateTime Clamp(DateTime d) => d < DateTimePicker.MinimumDateTime ? DateTimePicker.MinimumDateTime.Date + d.TimeOfDay : d > DateTimePicker.MaximumDateTime ? DateTimePicker.MaximumDateTime : d;
         void Format()
         {
             var f = Properties.Mask.EditMask != "" && Properties.Mask.EditMask.Length > 1 ? Properties.Mask.EditMask : Properties.DisplayFormat.FormatString;
