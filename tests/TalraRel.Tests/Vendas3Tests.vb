@@ -25,7 +25,7 @@ Public Class Vendas3Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         Limpa()
         Tela.Fim()
-        Config.CaixaNumero = ""
+        Config.CaixaNumero = "1"
     End Sub
 
     Private Shared Sub Limpa()
