@@ -433,7 +433,7 @@ Public Class RelatoriosTests
 
     ' J-054-147 Relatórios ▸ Mala Direta: the customers selected by code are marked, and Enviar
     ' E-mail sends each the text written, with his first name in it, through the store's SMTP server
-    <Fact(Skip:="Mono's SMTP client and this listener sometimes wait on each other for good (seen in .ci/run); the mailing job is tried by hand")>
+    <Fact(Skip:="Mono's SMTP client and this listener sometimes wait on each other for good in .ci/run")>
     Public Sub MalaDiretaEnviaEmail()
         Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [e-mail], [Deletado], [Mala Direta]) VALUES (993247, 'TESTE I32 JOANA SILVA', 1, 'joana@exemplo.com.br', 0, 0)")
         Dim ouvinte As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
