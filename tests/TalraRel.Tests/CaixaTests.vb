@@ -178,6 +178,12 @@ Public Class CaixaTests
         IO.Directory.CreateDirectory("C:/Ms/MisterChefNet/PDV/Dados/Fechamentos/Impressos")
         ' a register with a Bematech ECF that closes the fiscal day with the register
         Dim modelo = Config.Config_Perifericos_Modelo_ECF, serie = Config.Config_Perifericos_Serie_ECF, emiteZ = Config.Config_Perifericos_EmitirZ_Fechamento_Caixa
+        ' its reports on the till printer (no PAF requirement keeping them off it), so the closing
+        ' report is printed and the day's Z is what reaches the ECF
+        Dim requisitos = Config.dsPafRequisitos
+        Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [ImprimirRelatoriosImpressoraCaixa] = 1")
+        Config.dsPafRequisitos = New DataSet()
+        Config.dsPafRequisitos.Tables.Add().Columns.AddRange({New DataColumn("Perfil"), New DataColumn("DscItem")})
         Config.Config_Perifericos_Modelo_ECF = "BEMATECH MP4200"
         Config.Config_Perifericos_Serie_ECF = "BE091010100011234567"
         Config.Config_Perifericos_EmitirZ_Fechamento_Caixa = True
@@ -204,6 +210,8 @@ Public Class CaixaTests
             Assert.Equal(1, Ambiente.Consulta("SELECT 1 FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9 AND [Finalizado] = 1").Rows.Count)
         Finally
             ComCLS.UsandoECF = False
+            Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [ImprimirRelatoriosImpressoraCaixa] = 0")
+            Config.dsPafRequisitos = requisitos
             Config.Config_Perifericos_Modelo_ECF = modelo
             Config.Config_Perifericos_Serie_ECF = serie
             Config.Config_Perifericos_EmitirZ_Fechamento_Caixa = emiteZ

@@ -89,6 +89,9 @@ Public Class Fiscal2Tests
                           "VALUES ('TESTEI26GECF', 1, 99126, '2020-03-11', '2020-03-11 10:00', 'N', 30, 30, 1, '35200399126', 1, 1)")
         Ambiente.Consulta("INSERT INTO [Caixa] ([loja], [data caixa], [ordem nota fiscal], [Serie Nota Fiscal], [Subserie Nota Fiscal], [Valor Total], [Sangria], [Repique], [Data Operação]) " &
                           "VALUES (1, '2020-03-12', 99126, 'D', '1', 12.5, 0, 0, '2020-03-12 13:00')")
+        ' the taxed CFOP the consumer notes and Z reductions are given, as the settings screen stores it
+        Dim cfop = Ambiente.Consulta("SELECT [CFOP Tributado] FROM [Configurações Geral]").Rows(0)(0)
+        Ambiente.Consulta("UPDATE [Configurações Geral] SET [CFOP Tributado] = '5102'")
         Dim texto As String = ""
         Dim mensagens = Tela.Abre(Of FRM_Ato_COTEPE_ICMS_35_2005)(
             Sub()
@@ -101,6 +104,7 @@ Public Class Fiscal2Tests
                 CType(Tela.Membro(t, "btFiltrar"), Stimulsoft.Controls.StiButton).PerformClick()
                 texto = CType(Tela.Membro(t, "txtAtoCotepe"), Control).Text
             End Sub)
+        Ambiente.Consulta("UPDATE [Configurações Geral] SET [CFOP Tributado] = " & If(IsDBNull(cfop), "NULL", "'" & cfop & "'"))
         Dim linhas = texto.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.True(linhas.Any(Function(l) l.StartsWith("|C020|") AndAlso l.Contains("|55|") AndAlso l.Contains("|99126|") AndAlso l.Contains("35200399126")), String.Join(" / ", mensagens) & vbLf & texto)
         Assert.Contains(linhas, Function(l) l.StartsWith("|C550|") AndAlso l.Contains("|02|") AndAlso l.Contains("|D|") AndAlso l.Contains("|99126|") AndAlso l.Contains("|12,50|"))

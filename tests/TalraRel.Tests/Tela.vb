@@ -22,6 +22,8 @@ Public Module Tela
         Config.ConfigUsuarioCodigo = "1"
         Config.ConfigUsuarioNome = "ADMINISTRADOR"
         ClasseFuncoesGerais.ConfigLoja = "1"
+        ' the terminal's register, as the start leaves it (the main window's monthly SPED inventory passes it on)
+        If String.IsNullOrEmpty(Config.CaixaNumero) Then Config.CaixaNumero = "1"
         ' the user's personal certificate store under the name MY, as start links it
         Dim certificados = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), ".mono/certs")
         IO.Directory.CreateDirectory(IO.Path.Combine(certificados, "My"))

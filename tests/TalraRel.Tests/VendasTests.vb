@@ -177,6 +177,8 @@ Public Class VendasTests
         Dim antes = IO.Directory.GetFiles(spool)
         ' reports and checks on the till printer, as the store's peripherals settings say
         Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [ImprimirRelatoriosImpressoraCaixa] = 1")
+        ' the check with its amounts and each person's share, as the bill settings say
+        Ambiente.Consulta("UPDATE [Configurações Conta] SET [Imprimir Divisão Conta] = 'True', [ImprimirValoresConferenciaConta] = 1")
         ' the PAF-ECF requirements a passed licence check leaves (its file's profile and items),
         ' none of them (LII) keeping reports off the till printer
         Dim requisitos = Config.dsPafRequisitos
@@ -194,6 +196,7 @@ Public Class VendasTests
         Finally
             Config.dsPafRequisitos = requisitos
             Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [ImprimirRelatoriosImpressoraCaixa] = 0")
+            Ambiente.Consulta("UPDATE [Configurações Conta] SET [Imprimir Divisão Conta] = NULL, [ImprimirValoresConferenciaConta] = 0")
         End Try
         Dim impressos = IO.Directory.GetFiles(spool).Except(antes).ToList()
         Assert.True(impressos.Count = 1, String.Join(" / ", mensagens))
@@ -202,7 +205,7 @@ Public Class VendasTests
         ' 12,50 plus the 10% service
         Assert.True(texto.Contains("Mesa: " & Mesa), texto)
         Assert.Equal(2, Text.RegularExpressions.Regex.Matches(texto, "TESTE PRODUT +1").Count)
-        Assert.Contains("TOTAL P/ PESSOA  6,88", texto)
+        Assert.True(texto.Contains("TOTAL P/ PESSOA  6,88"), texto)
         Dim conta = Ambiente.Consulta("SELECT [Nº Pessoas] FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
         Assert.True(conta.Rows.Count = 1, String.Join(" / ", mensagens))
         Assert.Equal(2, CInt(conta.Rows(0)(0)))
