@@ -204,7 +204,7 @@ Partial Public Class FRM_Consulta_Orcamento
 
     ''' <summary>
     ''' Builds the quote document from its items: imprimir sends it to the printer, otherwise it
-    ''' opens in the preview, from which it is sent by e-mail.
+    ''' is sent to the customer by e-mail (EnvioOrcamento).
     ''' </summary>
     Public Sub GerarRelatorio(ByVal imprimir As Boolean, ByVal idOrcamento As Integer, ByVal codigoLoja As Integer)
         Try
@@ -234,7 +234,14 @@ Partial Public Class FRM_Consulta_Orcamento
             If imprimir Then
                 link.PrintDlg()
             Else
-                link.ShowPreviewDialog()
+                ' the quote goes to the customer's e-mail as a PDF in the folder EnvioOrcamento
+                ' attaches from (it deletes the file once sent)
+                Dim nomeArquivo As String = "Orcamento_" & _OrcamentoRelatorio.Numero & "_" & _OrcamentoRelatorio.CodigoLoja & ".pdf"
+                IO.Directory.CreateDirectory("C:\Ms\MisterChefNet\Arquivos")
+                link.ExportToPdf("C:\Ms\MisterChefNet\Arquivos\" & nomeArquivo)
+                If New EnvioOrcamento().EnviarOrcamentoEmail(CInt(_OrcamentoRelatorio.CodigoCliente), _OrcamentoRelatorio.CodigoLoja, nomeArquivo) Then
+                    MsgBox("Orçamento enviado por e-mail!", MsgBoxStyle.Information, Config.paf_nome)
+                End If
             End If
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", True)
