@@ -225,12 +225,9 @@ Public Class Estoque4Tests
         Next
     End Sub
 
-    ' J-054-69 Vendas ▸ Orçamento, Enviar por e-mail: a saved quote, found again, goes to its
-    ' customer's e-mail with the quote's text and its items attached, through the SMTP server the
-    ' e-mail settings name (this machine)
-    <Fact>
-    Public Sub OrcamentoEnviadoPorEmail()
-        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Telefone], [Nome Cliente], [Endereço], [Numero], [Bairro], [Taxa Entrega], [e-mail]) VALUES (" & Cliente & ", 1, '1133993410', 'TESTE ESTOQUE4 CLIENTE', 'RUA TESTE', 10, 'TESTE BAIRRO', 0, 'cliente@exemplo.com.br')")
+    ''' <summary>A quote for the seeded customer (e-mail as given), saved, found again and sent by e-mail through an SMTP listener the e-mail settings name; answers the boxes shown and keeps what the listener got.</summary>
+    Private Shared Function OrcamentoPorEmail(ByVal email As String, ByRef texto As String) As List(Of String)
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Telefone], [Nome Cliente], [Endereço], [Numero], [Bairro], [Taxa Entrega], [e-mail]) VALUES (" & Cliente & ", 1, '1133993410', 'TESTE ESTOQUE4 CLIENTE', 'RUA TESTE', 10, 'TESTE BAIRRO', 0, '" & email & "')")
         Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 997 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (997, 'TESTE ESTOQUE4 TAXA', 1, 1, 'F', 'UN')")
         Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
                           "VALUES (" & Produto2 & ", 'TESTE ESTOQUE4 BOLO', 10, 1, 0, 'F', 1, 0, 100, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
@@ -271,15 +268,13 @@ Public Class Estoque4Tests
                         Throw
                     End Try
                 End Sub)
+            ' the send is over (or never began): the listener's thread ends
+            ouvinte.Stop()
             servidor.Join(15000)
-            Dim texto As String
             SyncLock recebido
                 texto = recebido.ToString()
             End SyncLock
-            Assert.True(mensagens.Contains("Orçamento enviado por e-mail!"), String.Join(" / ", mensagens) & " | " & texto)
-            Assert.Contains("<cliente@exemplo.com.br>", texto)
-            Assert.Contains("TESTE ESTOQUE4 CLIENTE", texto)
-            Assert.Contains(".pdf", texto)
+            Return mensagens
         Finally
             ouvinte.Stop()
             Restaura("CONFIG_EMAIL", configuracao)
@@ -287,5 +282,28 @@ Public Class Estoque4Tests
             ComCLS.FrmVenda = Nothing
             Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Nome Produto] = 'TESTE ESTOQUE4 TAXA'")
         End Try
+    End Function
+
+    ' J-054-69 Vendas ▸ Orçamento, Enviar por e-mail: a saved quote, found again, goes to its
+    ' customer's e-mail with the quote's text and its items attached, through the SMTP server the
+    ' e-mail settings name (this machine)
+    <Fact>
+    Public Sub OrcamentoEnviadoPorEmail()
+        Dim texto As String = ""
+        Dim mensagens = OrcamentoPorEmail("cliente@exemplo.com.br", texto)
+        Assert.True(mensagens.Contains("Orçamento enviado por e-mail!"), String.Join(" / ", mensagens) & " | " & texto)
+        Assert.Contains("<cliente@exemplo.com.br>", texto)
+        Assert.Contains("TESTE ESTOQUE4 CLIENTE", texto)
+        Assert.Contains(".pdf", texto)
+    End Sub
+
+    ' a customer without an e-mail address is told so, and nothing is sent
+    <Fact>
+    Public Sub OrcamentoSemEmailDoCliente()
+        Dim texto As String = ""
+        Dim mensagens = OrcamentoPorEmail("", texto)
+        Assert.Contains("Cliente não possui e-mail cadastrado!", mensagens)
+        Assert.DoesNotContain("Orçamento enviado por e-mail!", mensagens)
+        Assert.Equal("", texto)
     End Sub
 End Class
