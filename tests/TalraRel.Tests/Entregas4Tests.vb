@@ -115,6 +115,43 @@ Public Class Entregas4Tests
         Assert.Equal("BOLO DE ANIVERSARIO", CStr(pedido.Rows(0)("Informacao")))
     End Sub
 
+    ' the scheduling screen's rules: a deposit under the store's minimum (30% of the order) is
+    ' refused, then a day already past; a deposit of 30% for tomorrow is taken into the schedule
+    <Fact>
+    Public Sub AgendamentoRecusaSinalMinimoEDiaPassado()
+        Licenca_Entrega_Programada = True
+        Config.Config_Entrega_Habilitar_Entrega_Programada = True
+        Ambiente.Consulta("UPDATE [Configurações Entrega] SET [EP_SINAL_MINIMO_OBRIGATORIO] = 30")
+        Dim agendado As Boolean
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_Vendas_Entrega_EP_Agendamento)(Sub() agendado = TelaEntregaProgramada_Agendamento("", "99485", "100,00", False, "", ""),
+                Sub(t)
+                    Dim data = CType(Tela.Membro(t, "txtDataAgenda"), DevExpress.XtraEditors.DateEdit)
+                    data.DateTime = Today.AddDays(1).AddHours(10)
+                    Tela.Clica(t, "BtnMenuConfirma")
+                    ' a deposit of 30,00 in cash, on a day already past
+                    CType(Tela.Membro(t, "cbFormaPgto"), ComboBox).SelectedIndex = 0
+                    CType(Tela.Membro(t, "txtValor"), Control).Text = "30,00"
+                    GetType(FRM_Vendas_Entrega_EP_Agendamento).GetMethod("AdicionaPgtoGrid", Tela.Flags).Invoke(t, Nothing)
+                    GetType(FRM_Vendas_Entrega_EP_Agendamento).GetMethod("CalculaTotais", Tela.Flags).Invoke(t, Nothing)
+                    data.DateTime = Today.AddDays(-1).AddHours(10)
+                    Tela.Clica(t, "BtnMenuConfirma")
+                    data.DateTime = Today.AddDays(1).AddHours(10)
+                    Tela.Clica(t, "BtnMenuConfirma")
+                End Sub)
+            Assert.True(mensagens.Count = 2, String.Join(" / ", mensagens))
+            Assert.StartsWith(" O valor de sinal informado é menor do que o mínimo configurado!", mensagens(0))
+            Assert.Contains("30,00", mensagens(0))
+            Assert.Equal("Data da Agendamento é anterior ao dia de Hoje.", mensagens(1))
+            Assert.True(agendado, String.Join(" / ", mensagens))
+            Assert.Equal(Today.AddDays(1).AddHours(10), CDate(objEP.DataHoraAgendamento))
+            Assert.Equal("DINHEIRO", objEP.Sinal(0).FormaPgto)
+            Assert.Equal(30D, CDec(objEP.Sinal(0).Valor))
+        Finally
+            Ambiente.Consulta("UPDATE [Configurações Entrega] SET [EP_SINAL_MINIMO_OBRIGATORIO] = 0")
+        End Try
+    End Sub
+
     ' J-054-81: the delivery map's "Filtrar Entrega Programada" with the filter's agreed period
     ' shows the scheduled order inside it, not one outside it nor an order not scheduled
     <Fact>
