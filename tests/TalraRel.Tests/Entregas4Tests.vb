@@ -153,7 +153,8 @@ Public Class Entregas4Tests
     End Sub
 
     ' J-054-81: the delivery map's "Filtrar Entrega Programada" with the filter's agreed period
-    ' shows the scheduled order inside it, not one outside it nor an order not scheduled
+    ' shows the scheduled order inside it, with its agreed hour and note, not one outside it nor
+    ' an order not scheduled
     <Fact>
     Public Sub MapaFiltraEntregasProgramadas()
         Licenca_Entrega_Programada = True
@@ -193,6 +194,10 @@ Public Class Entregas4Tests
             Dim mostrados = Enumerable.Range(0, pedidos.DataRowCount).Select(Function(i) CStr(pedidos.GetRowCellValue(i, "Pedido"))).Where(Function(p) p.StartsWith("9948")).ToList()
             Assert.Equal({"99482"}, mostrados)
             Assert.Contains(amanha.ToString("dd/MM/yyyy"), mapa.Text)
+            ' the order focused (as the grid's arrow keys select it): its agreed hour and note
+            Assert.True(CBool(GetType(FRM_Vendas_Entrega_Mapa_1024x768).GetMethod("ProdutoSelect", Tela.Flags).Invoke(mapa, Nothing)))
+            Assert.Equal(amanha.AddHours(15), CDate(CType(Tela.Membro(mapa, "lblFiltroPesquisa"), Control).Text))
+            Assert.Equal("BOLO DE ANIVERSARIO", CType(Tela.Membro(mapa, "txtInformacao"), Control).Text)
         Finally
             filtro.Dispose()
             mapa.Dispose()
