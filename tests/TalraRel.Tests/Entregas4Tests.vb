@@ -269,6 +269,28 @@ Public Class Entregas4Tests
         Assert.Equal("335260000000777", CStr(Ambiente.Consulta("SELECT [Protocolo_NFe] FROM [ECF LOG] WHERE [nº caixa] = '9492'").Rows(0)(0)))
     End Sub
 
+    ' a closed register's receipt is not deleted: Delete on it leaves its rows
+    <Fact>
+    Public Sub CupomDeCaixaFechadoNaoEliminado()
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Período], [Setor], [COO], [Valor Total], [Tipo Pagamento], [Sangria], [Repique], [Mesa]) VALUES (1, '" & Dia & "', 9492, 94922, 'NOITE', 'Balcão', 0, 15, 'DINHEIRO', 0, 0, 0)")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Nº Caixa], [Nº Cupom], [Período], [Data Caixa], [Composição]) VALUES (994922, 'TESTE SUCO CUPOM', 1, 15, 1, 9492, 94922, 'NOITE', '" & Dia & "', 0)")
+        Dim linhas As Integer
+        Dim mensagens = Tela.Abre(Of FRM_Visualiza_Cupons)(Sub() TelaVisualizaCupons("CUPONS CAIXA FECHADO", False),
+            Sub(t)
+                CType(Tela.Membro(t, "txtCupom"), Control).Text = "94922"
+                Pesquisa(t)
+                Dim recibos = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                recibos.FocusedRowHandle = 0
+                GetType(FRM_Visualiza_Cupons).GetMethod("GridView2_KeyDown", Tela.Flags).Invoke(t, {recibos, New KeyEventArgs(Keys.Delete)})
+                Application.DoEvents()
+                linhas = recibos.DataRowCount
+            End Sub)
+        Assert.Empty(mensagens)
+        Assert.Equal(1, linhas)
+        Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [Caixa] WHERE [Nº Caixa] = 9492 AND [Nº Cupom] = 94922").Rows.Count)
+        Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [Produto] WHERE [Nº Caixa] = 9492 AND [Nº Cupom] = 94922").Rows.Count)
+    End Sub
+
     ' the receipts' search with no criterion asks for one
     <Fact>
     Public Sub PesquisaSemCriterioRecusada()
