@@ -181,7 +181,9 @@ Public Class CaixaTests
         ' its reports on the till printer (no PAF requirement keeping them off it), so the closing
         ' report is printed and the day's Z is what reaches the ECF
         Dim requisitos = Config.dsPafRequisitos
-        Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [ImprimirRelatoriosImpressoraCaixa] = 1")
+        Dim perifericos = Ambiente.Consulta("SELECT [Modelo ECF], [Emitir Z Fechamento Caixa], [ImprimirRelatoriosImpressoraCaixa] FROM [Configurações Periféricos]").Rows(0)
+        ' in the peripherals settings too, which the closing screen loads again
+        Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [Modelo ECF] = 'BEMATECH MP4200', [Emitir Z Fechamento Caixa] = 1, [ImprimirRelatoriosImpressoraCaixa] = 1")
         Config.dsPafRequisitos = New DataSet()
         Config.dsPafRequisitos.Tables.Add().Columns.AddRange({New DataColumn("Perfil"), New DataColumn("DscItem")})
         Config.Config_Perifericos_Modelo_ECF = "BEMATECH MP4200"
@@ -210,7 +212,7 @@ Public Class CaixaTests
             Assert.Equal(1, Ambiente.Consulta("SELECT 1 FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9 AND [Finalizado] = 1").Rows.Count)
         Finally
             ComCLS.UsandoECF = False
-            Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [ImprimirRelatoriosImpressoraCaixa] = 0")
+            Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [Modelo ECF] = " & Valor(perifericos(0)) & ", [Emitir Z Fechamento Caixa] = " & Valor(perifericos(1)) & ", [ImprimirRelatoriosImpressoraCaixa] = " & Valor(perifericos(2)))
             Config.dsPafRequisitos = requisitos
             Config.Config_Perifericos_Modelo_ECF = modelo
             Config.Config_Perifericos_Serie_ECF = serie
@@ -250,4 +252,9 @@ Public Class CaixaTests
         Return o.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
     End Function
 
+    Private Shared Function Valor(ByVal v As Object) As String
+        If IsDBNull(v) Then Return "NULL"
+        If TypeOf v Is Boolean Then Return If(CBool(v), "1", "0")
+        Return "'" & CStr(v) & "'"
+    End Function
 End Class

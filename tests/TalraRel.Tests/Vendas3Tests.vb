@@ -31,7 +31,7 @@ Public Class Vendas3Tests
     Private Shared Sub Limpa()
         Ambiente.Consulta("DELETE FROM [Tablitas] WHERE [Código Funcionário] = " & Garcom & "; " &
                           "DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = " & Garcom & "; " &
-                          "DELETE FROM [Recebimentos] WHERE [Nº Caixa] = " & Caixa & "; " &
+                          "DELETE FROM [Recebimentos] WHERE [Nº Caixa] = " & Caixa & "; DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = " & Caixa & "; " &
                           "DELETE FROM [Comissões Local] WHERE [Código Vendedor] = " & Garcom & "; " &
                           "DELETE FROM [Estoque] WHERE [Nome Produto] = 'TESTE I28B SERVICO'; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
                           "DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = " & Cliente & "; DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cliente & "; " &
@@ -80,8 +80,9 @@ Public Class Vendas3Tests
     Public Sub RepiqueLancadoParaOAtendente()
         Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Loja], [Habilitado]) VALUES (" & Garcom & ", 'TESTE I28B GARCOM', 1, 1); " &
                           "INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Incluir], [Gravar], [Modulo], [Tela]) VALUES (" & Garcom & ", 1, 1, 1, 'VENDAS', 'VENDAS')")
+        ' the till this terminal opened
+        Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE I28B', '1', " & Caixa & ")")
         Dim mensagens = MesaAbre(Sub(t)
-                                     ' the till this terminal opened
                                      Config.CaixaNumero = CStr(Caixa)
                                      Dim entrada = CType(Membro(t, "txtInputDado"), Control)
                                      Tela.Clica(t, "btnMenuRepique")

@@ -179,6 +179,9 @@ Public Class VendasTests
         Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [ImprimirRelatoriosImpressoraCaixa] = 1")
         ' the check with its amounts and each person's share, as the bill settings say
         Ambiente.Consulta("UPDATE [Configurações Conta] SET [Imprimir Divisão Conta] = 'True', [ImprimirValoresConferenciaConta] = 1")
+        ' and the 10% service the sales settings charge
+        Dim servico = Ambiente.Consulta("SELECT [Cobrar Serviço], [Valor Serviço] FROM [Configurações Vendas]").Rows(0)
+        Ambiente.Consulta("UPDATE [Configurações Vendas] SET [Cobrar Serviço] = 1, [Valor Serviço] = 10")
         ' the PAF-ECF requirements a passed licence check leaves (its file's profile and items),
         ' none of them (LII) keeping reports off the till printer
         Dim requisitos = Config.dsPafRequisitos
@@ -197,6 +200,7 @@ Public Class VendasTests
             Config.dsPafRequisitos = requisitos
             Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [ImprimirRelatoriosImpressoraCaixa] = 0")
             Ambiente.Consulta("UPDATE [Configurações Conta] SET [Imprimir Divisão Conta] = NULL, [ImprimirValoresConferenciaConta] = 0")
+            Ambiente.Consulta("UPDATE [Configurações Vendas] SET [Cobrar Serviço] = " & If(IsDBNull(servico(0)), "NULL", If(CBool(servico(0)), "1", "0")) & ", [Valor Serviço] = " & If(IsDBNull(servico(1)), "NULL", CDec(servico(1)).ToString(Globalization.CultureInfo.InvariantCulture)))
         End Try
         Dim impressos = IO.Directory.GetFiles(spool).Except(antes).ToList()
         Assert.True(impressos.Count = 1, String.Join(" / ", mensagens))
