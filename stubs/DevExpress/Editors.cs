@@ -767,9 +767,17 @@ namespace DevExpress.XtraEditors
         public ProgressBarControl() : this(new ProgressBar()) { }
         ProgressBarControl(ProgressBar b) : base(b, new RepositoryItemProgressBar()) { bar = b; }
         public new RepositoryItemProgressBar Properties => (RepositoryItemProgressBar)base.Properties;
-        public int Position { get => bar.Value; set => EditValue = value; }
+        // The SPED classes advance the bar from their background thread: there the change goes to the
+        // bar's own thread, as Windows hands it a message, and does not paint beside that thread's painting
+        public int Position { get => bar.Value; set { if (!DaOutraThread(() => Position = value)) EditValue = value; } }
         public void PerformStep() => Position = Math.Min(bar.Maximum, Position + Properties.Step);
-        public void Increment(int value) => Position = Math.Min(bar.Maximum, Position + value);
+        public void Increment(int value) { if (!DaOutraThread(() => Increment(value))) Position = Math.Min(bar.Maximum, Position + value); }
+        bool DaOutraThread(Action mudanca)
+        {
+            if (!InvokeRequired || !IsHandleCreated) return false;
+            BeginInvoke(mudanca);
+            return true;
+        }
         internal override void Show(object v)
         {
             int.TryParse(Convert.ToString(v), out var i);

@@ -146,7 +146,7 @@ Public Class FiscalTests
 
     ' J-054-104: the SPED Fiscal file of February 2013 (report 85's screen, profile A as it
     ' opens) holds the store's 0000 and the NF-e the screen issued that month as its C100
-    <Fact(Skip:="hung .ci/run for 10 minutes after the file's message when run after the other classes; passes alone")>
+    <Fact>
     Public Sub SpedFiscalDoMesComC100()
         Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [nf-e] = 1 AND [coo] = 93042")
         Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [nf-e] = 1 AND [coo] = 93042")
