@@ -405,35 +405,62 @@ Public Class RelatoriosTests
         Assert.Equal(40.0, fatias("TESTE I32 VINHOS"))
     End Sub
 
-    ''' <summary>An SMTP server on this machine that keeps what it is sent.</summary>
+    ''' <summary>
+    ''' An SMTP server on this machine, on a thread of its own, that keeps what it is sent: each
+    ''' command gets its answer (EHLO its several lines), a client that does not come in 30 s or
+    ''' goes silent for 10 s is given up and the connection closed, so neither side waits for good.
+    ''' </summary>
     Private Shared Function ServidorSmtp(ByVal ouvinte As Net.Sockets.TcpListener, ByVal recebido As IO.StringWriter) As Threading.Thread
-        Dim t As New Threading.Thread(Sub()
-                                          Using c = ouvinte.AcceptTcpClient(), s = c.GetStream(), r As New IO.StreamReader(s), w As New IO.StreamWriter(s) With {.AutoFlush = True, .NewLine = vbCrLf}
-                                              w.WriteLine("220 localhost")
-                                              Dim dados = False
-                                              Do
-                                                  Dim linha = r.ReadLine()
-                                                  If linha Is Nothing Then Exit Do
-                                                  If dados Then
-                                                      If linha = "." Then dados = False : w.WriteLine("250 ok") Else recebido.WriteLine(linha)
-                                                  ElseIf linha.StartsWith("DATA") Then
-                                                      dados = True : w.WriteLine("354 go")
-                                                  ElseIf linha.StartsWith("QUIT") Then
-                                                      w.WriteLine("221 bye") : Exit Do
-                                                  Else
-                                                      recebido.WriteLine(linha)
-                                                      w.WriteLine("250 ok")
-                                                  End If
-                                              Loop
-                                          End Using
-                                      End Sub) With {.IsBackground = True}
+        Dim t As New Threading.Thread(
+            Sub()
+                Try
+                    If Not ouvinte.Server.Poll(30000000, Net.Sockets.SelectMode.SelectRead) Then recebido.WriteLine("(no client came)") : Return
+                    Using c = ouvinte.AcceptTcpClient()
+                        c.ReceiveTimeout = 10000
+                        c.SendTimeout = 10000
+                        Dim s = c.GetStream()
+                        Dim r As New IO.StreamReader(s, New Text.UTF8Encoding(False))
+                        ' each answer whole, in one write
+                        Dim responde = Sub(texto As String)
+                                           Dim bytes = Text.Encoding.ASCII.GetBytes(texto & vbCrLf)
+                                           s.Write(bytes, 0, bytes.Length)
+                                       End Sub
+                        responde("220 localhost ESMTP")
+                        Dim dados = False
+                        Do
+                            Dim linha = r.ReadLine()
+                            If linha Is Nothing Then Exit Do
+                            If dados Then
+                                If linha = "." Then
+                                    dados = False : responde("250 ok")
+                                Else
+                                    recebido.WriteLine(If(linha.StartsWith(".."), linha.Substring(1), linha))
+                                End If
+                                Continue Do
+                            End If
+                            recebido.WriteLine(linha)
+                            Select Case linha.Split(" "c)(0).ToUpperInvariant()
+                                Case "EHLO" : responde("250-localhost" & vbCrLf & "250-8BITMIME" & vbCrLf & "250 SIZE 10485760")
+                                Case "HELO", "MAIL", "RCPT", "RSET", "NOOP" : responde("250 ok")
+                                Case "DATA" : dados = True : responde("354 go")
+                                Case "QUIT" : responde("221 bye") : Exit Do
+                                Case Else : responde("502 not implemented")
+                            End Select
+                        Loop
+                        c.Client.Shutdown(Net.Sockets.SocketShutdown.Both)
+                    End Using
+                Catch ex As Exception
+                    ' a timeout, or the listener stopped: the test sees it in what was received
+                    recebido.WriteLine("(" & ex.Message & ")")
+                End Try
+            End Sub) With {.IsBackground = True, .Name = "ServidorSmtp"}
         t.Start()
         Return t
     End Function
 
     ' J-054-147 Relatórios ▸ Mala Direta: the customers selected by code are marked, and Enviar
     ' E-mail sends each the text written, with his first name in it, through the store's SMTP server
-    <Fact(Skip:="Mono's SMTP client and this listener sometimes wait on each other for good in .ci/run")>
+    <Fact>
     Public Sub MalaDiretaEnviaEmail()
         Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [e-mail], [Deletado], [Mala Direta]) VALUES (993247, 'TESTE I32 JOANA SILVA', 1, 'joana@exemplo.com.br', 0, 0)")
         Dim ouvinte As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
@@ -469,12 +496,13 @@ Public Class RelatoriosTests
                         Tela.Clica(t, "btnMenuEnviarEmail")
                     End Using
                 End Sub)
-            servidor.Join(5000)
+            Assert.True(servidor.Join(15000), "the SMTP listener still waits: " & recebido.ToString)
             Assert.Equal({"E-mails enviados com sucesso!"}, mensagens)
             Assert.Contains("<joana@exemplo.com.br>", recebido.ToString)
             Assert.Contains("Novidades", recebido.ToString)
         Finally
             ouvinte.Stop()
+            servidor.Join(15000)
             IO.File.WriteAllText(ini, original)
             FuncoesDados.EmailAssunto = ""
         End Try
