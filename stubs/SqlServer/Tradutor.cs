@@ -160,6 +160,27 @@ class Tradutor : TSqlFragmentVisitor
         if (!top.Percent) Regra(q, () => T(q) + " LIMIT " + T(top.Expression));
     }
 
+    public override void Visit(BinaryQueryExpression b)
+    {
+        // SQL Server orders a UNION also by a column of its first SELECT named as in its table
+        // (SELECT Desc_Area Sigla ... UNION ... ORDER BY Desc_Area); MariaDB knows only the result's name
+        if (b.OrderByClause == null) return;
+        QueryExpression q = b;
+        while (q is BinaryQueryExpression bq) q = bq.FirstQueryExpression;
+        while (q is QueryParenthesisExpression qp) q = qp.QueryExpression;
+        if (q is not QuerySpecification primeira) return;
+        var colunas = primeira.SelectElements.OfType<SelectScalarExpression>().ToList();
+        foreach (var o in b.OrderByClause.OrderByElements)
+        {
+            if (o.Expression is not ColumnReferenceExpression { MultiPartIdentifier: { } m } c) continue;
+            string nome = m.Identifiers[^1].Value;
+            if (m.Identifiers.Count == 1 && colunas.Any(s => s.ColumnName?.Value.Equals(nome, StringComparison.OrdinalIgnoreCase) == true)) continue;
+            var coluna = colunas.FirstOrDefault(s => s.ColumnName != null && s.Expression is ColumnReferenceExpression { MultiPartIdentifier: { } mi } &&
+                mi.Identifiers[^1].Value.Equals(nome, StringComparison.OrdinalIgnoreCase) && (m.Identifiers.Count == 1 || mi.Identifiers.Count > 1 && mi.Identifiers[^2].Value.Equals(m.Identifiers[^2].Value, StringComparison.OrdinalIgnoreCase)));
+            if (coluna != null) Regra(c, () => Q(coluna.ColumnName.Value));
+        }
+    }
+
     static IEnumerable<string> Nomes(TableReference t) => t switch
     {
         NamedTableReference n => new[] { n.Alias?.Value ?? n.SchemaObject.BaseIdentifier.Value },

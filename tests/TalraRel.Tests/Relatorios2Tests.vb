@@ -52,6 +52,7 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Pedidos Compras Entregues] WHERE [Fornecedor] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [SetoresVenda] WHERE [Setor] LIKE 'TESTE REL2%'")
+        Ambiente.Consulta("DELETE FROM [Area_Loja] WHERE [Desc_Area] LIKE 'TESTE REL2%'")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -207,10 +208,13 @@ Public Class Relatorios2Tests
     End Sub
 
     ' J-054-140 report 81, Venda Sintética: each product sold in the period with its quantity, price,
-    ' total and share, and the period's receipts, average ticket, cash drops and what is left
+    ' total and share, and the period's receipts, average ticket, cash drops and what is left; the
+    ' store areas listed for its filter by their description, after the blank one
     <Fact>
     Public Sub Relatorio81VendaSintetica()
         Const Dia81 As String = "2026-10-23"
+        Ambiente.Consulta("INSERT INTO [Area_Loja] ([Codigo_Area], [Desc_Area]) VALUES (9381, 'TESTE REL2 SALAO')")
+        Dim areas As New List(Of String)
         For Each venda In {"'TESTE REL2 SUCO', 'TESTE REL2 SUCOS', 2, 5", "'TESTE REL2 SUCO', 'TESTE REL2 SUCOS', 1, 5", "'TESTE REL2 BOLO', 'TESTE REL2 DOCES', 1, 5"}
             Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Subgrupo], [Quantidade], [Preço], [Loja], [Nº Caixa], [Data Caixa], [Composição]) VALUES (993281, " & venda & ", 1, 9332, '" & Dia81 & "', 0)")
         Next
@@ -219,6 +223,7 @@ Public Class Relatorios2Tests
         Next
         Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Venda_Sintetica)("81",
             Sub(t)
+                areas.AddRange(CType(Tela.Membro(t, "cbArea"), ComboBox).Items.Cast(Of DataRowView)().Select(Function(r) r("Sigla").ToString()))
                 Filtra(t, CDate(Dia81), CDate(Dia81))
                 Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL2 SUCO")
                 Assert.Single(l)
@@ -231,9 +236,9 @@ Public Class Relatorios2Tests
                 Assert.Equal(10D, CDec(Valor(t, "GridView2", l(0), "DESPESA")))
                 Assert.Equal(40D, CDec(Valor(t, "GridView2", l(0), "DIFERENCA")))
             End Sub)
-        ' only the store-area list's failure on opening: its query orders a UNION by a source column, which the
-        ' SQL Server stand-in does not take
-        Assert.All(mensagens, Sub(m) Assert.True(m.Contains("Desc_Area") OrElse m.StartsWith("Erro: Cannot find table 0"), m))
+        Assert.Empty(mensagens)
+        Assert.Equal("", areas(0))
+        Assert.Contains("TESTE REL2 SALAO", areas)
     End Sub
 
     ' J-054-139 report 67, Mapa Resumo ECF: the store's Z reduction of the day with its grand total,
