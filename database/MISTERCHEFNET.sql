@@ -6643,11 +6643,11 @@ CREATE TABLE [Visualiza Comissões Pendentes] (
 [Código Vendedor] int NULL,
 [Nome Vendedor] varchar(100) NULL,
 [Total Produtos] decimal(18,4) NULL,
-[Esperado] varchar(100) NULL,
-[Realizado] varchar(100) NULL,
+[Esperado] decimal(18,4) NULL,
+[Realizado] decimal(18,4) NULL,
 [Repique] decimal(18,4) NULL,
 [Total] decimal(18,4) NULL,
-[Receber] varchar(100) NULL
+[Receber] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Visualiza Meio Pagamento] (

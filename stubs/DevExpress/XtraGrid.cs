@@ -544,7 +544,8 @@ namespace DevExpress.XtraGrid.Views.Base
                 dc.ReadOnly = !Editable || !c.OptionsColumn.AllowEdit || c.OptionsColumn.ReadOnly;
                 dc.SortMode = DataGridViewColumnSortMode.Programmatic;
                 dc.Resizable = c.OptionsColumn.AllowSize && !c.OptionsColumn.FixedWidth ? DataGridViewTriState.True : DataGridViewTriState.False;
-                dc.DefaultCellStyle.Format = c.DisplayFormat.FormatString;
+                // a composite format ("{0:n2}") as the grid's cell format is its item's format ("n2")
+                dc.DefaultCellStyle.Format = c.DisplayFormat.FormatString.StartsWith("{") ? c.DisplayFormat.FormatString.Trim('{', '}').Split(':').Skip(1).FirstOrDefault() ?? "" : c.DisplayFormat.FormatString;
                 Style(dc.DefaultCellStyle, c.AppearanceCell);
                 Style(dc.HeaderCell.Style, c.AppearanceHeader);
                 grid.Columns.Add(dc);

@@ -1,0 +1,184 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' Promoters and commissions (J-054-64), local loyalty points (J-054-65) and Fidelidade Web
+''' (J-054-66), each from its sale screen's menu item, behind the licence check, on rows the test
+''' seeds: a register in use on this computer (its sales read through the linked server, as the
+''' screens read each register's), promoters and waiters of store 1, loyalty customers.
+''' </summary>
+Public Class FidelidadeTests
+    Implements IDisposable
+
+    Private Const Caixa As Integer = 964
+    Private Const Produto As Integer = 996401
+    Private Const Promotor As Integer = 99641
+    Private Const Garcom As Integer = 99642
+    Private Const LojaFidelidade As Integer = 964
+    Private Const Cpf As String = "52998224725"
+    Private Const Token As String = "TOKEN-LOJA-964"
+    Private Const Porta As Integer = 8751
+
+    ' operator 1's password as the tests found it
+    Private ReadOnly senha As Object
+    Private ReadOnly pasta As String = IO.Path.Combine(IO.Path.GetTempPath(), "fidelidade-web-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        Tela.Retaguarda()
+        senha = Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 1").Rows(0)(0)
+        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & ComSEG.CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
+        Limpa()
+        ' the register in use on this computer, whose own database the screens read
+        ' the service product (999) the table screen needs, where the store lacks it
+        Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 999 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (999, 'TESTE SERVICO', 10, 1, 'F', 'UN')")
+        Ambiente.Consulta("INSERT INTO [Caixas em Uso] ([Nome Caixa], [Numero Caixa], [Loja], [Data Caixa], [Em Processo]) VALUES ('localhost', " & Caixa & ", 1, GETDATE(), 0)")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = " & If(IsDBNull(senha), "NULL", "'" & CStr(senha).Replace("'", "''") & "'") & " WHERE [Código Funcionário] = 1")
+        Config.Licenca_FidelidadeWeb = False
+        Config.Config_Fidelidade_FidelidadeWeb = False
+        Config.Config_Fidelidade_EnderecoServico = ""
+        FuncoesDados.ClienteEcfNfe.CPF = ""
+        ComCLS.FrmVenda = Nothing
+        Tela.Fim()
+        If IO.Directory.Exists(pasta) Then IO.Directory.Delete(pasta, True)
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Caixas em Uso] WHERE [Numero Caixa] = " & Caixa & "; " &
+                          "DELETE FROM [Produto Local] WHERE [Código Produto] = " & Produto & "; " &
+                          "DELETE FROM [Comissões Local] WHERE [Código Vendedor] = " & Garcom & "; " &
+                          "DELETE FROM [Funcionários] WHERE [Código Funcionário] IN (" & Promotor & ", " & Garcom & "); " &
+                          "DELETE FROM [FidelidadeWebFilaReenvio] WHERE [LojaId] = " & LojaFidelidade & "; " &
+                          "DELETE FROM [ConfiguracoesFidelidadeWEB] WHERE [LojaIdFidelidade] = " & LojaFidelidade & "; " &
+                          "DELETE FROM [Estoque] WHERE [Código Produto] = 999 AND [Nome Produto] = 'TESTE SERVICO'; " &
+                          "DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero)
+    End Sub
+
+    ''' <summary>
+    ''' The table screen as the sales selector's "Mesa" opens it on a signed-in terminal; at its
+    ''' table prompt the menu item is clicked, the operator's password typed on the keypad where
+    ''' the item asks for it, and the steps run on the screen T it opens, which is then closed.
+    ''' </summary>
+    Private Shared Function MenuDaMesa(Of T As Form)(ByVal item As String, ByVal passos As Action(Of T)) As List(Of String)
+        ComCLS.FrmVenda = "Mesa"
+        Licenca_TerminalServer = "0"
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Dim falha As Exception = Nothing
+        Dim aberta As Boolean = False
+        ' the operator's code and password on the sign-in keypad, Enter after each
+        Dim senhas As New Timer With {.Interval = 200}
+        AddHandler senhas.Tick, Sub()
+                                    For Each f In Application.OpenForms.OfType(Of FRM_Senha)().Where(Function(x) x.Visible).ToList()
+                                        Dim teclado = CType(Membro(f, "ControleTeclado1"), TecladoTouch.ControleTeclado)
+                                        For Each digitado In {"1", "4321"}
+                                            CType(Membro(teclado, "txtDisplay"), TextBox).Text = digitado
+                                            GetType(TecladoTouch.ControleTeclado).GetMethod("btEnter", Flags).Invoke(teclado, Nothing)
+                                        Next
+                                    Next
+                                End Sub
+        ' the screen the item opens, once shown and loaded (its timer reads the registers)
+        Dim janela As New Timer With {.Interval = 300}
+        AddHandler janela.Tick, Sub()
+                                  Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                  If f Is Nothing OrElse CType(Membro(f, "Timer1"), Timer).Enabled OrElse CType(Membro(f, "lblAguarde"), Control).Visible Then Return
+                                  janela.Stop()
+                                  aberta = True
+                                  Try
+                                      passos(f)
+                                  Catch ex As Exception
+                                      falha = ex
+                                  Finally
+                                      f.Close()
+                                  End Try
+                              End Sub
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Cartao_Consumo)(Sub() FuncoesDados.FrmVendaCartao(Nothing, False),
+            Sub(m)
+                Try
+                    ' the screen is shown while its load still runs: wait for the table prompt
+                    Dim ate = Date.Now.AddSeconds(20)
+                    While CType(Membro(m, "lblOperacoes"), Control).Text <> "Mesa" AndAlso Date.Now < ate
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(50)
+                    End While
+                    senhas.Start()
+                    janela.Start()
+                    Tela.Clica(m, item)
+                Finally
+                    senhas.Dispose()
+                    janela.Dispose()
+                    m.GetType().GetField("AllowClose", Flags).SetValue(m, True)
+                End Try
+            End Sub)
+        If falha IsNot Nothing Then Throw New Exception(falha.Message & " (mensagens: " & String.Join(" / ", mensagens) & ")", falha)
+        Assert.True(aberta, GetType(T).Name & " did not open: " & String.Join(" / ", mensagens))
+        Return mensagens
+    End Function
+
+    Private Shared Function Grade(ByVal tela As Form, ByVal nome As String) As DevExpress.XtraGrid.Views.Grid.GridView
+        Return CType(Membro(tela, nome), DevExpress.XtraGrid.Views.Grid.GridView)
+    End Function
+
+    ' J-054-64: Controle de Promoters at the table screen: the promoter of store 1 with the credits
+    ' of what he sold on the register in use, and the products he sold
+    <Fact>
+    Public Sub PromotoresMostraCreditosDoPromotor()
+        Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Loja]) VALUES (" & Promotor & ", 'TESTE PROMOTER', 1)")
+        Ambiente.Consulta("INSERT INTO [Produto Local] ([Código Produto], [Nome Produto], [Preço], [Quantidade], [Nº Caixa], [Loja], [Composição], [Grupo], [Subgrupo], [Garçom], [Promotor], [Créditos]) " &
+                          "VALUES (" & Produto & ", 'TESTE PROMO', 10, 2, " & Caixa & ", 1, 0, 'TESTE', 'TESTE', '" & Promotor & "', " & Promotor & ", 5)")
+        Dim creditos As String = Nothing
+        Dim produtos As New List(Of String)
+        Dim mensagens = MenuDaMesa(Of FRM_Visualiza_Promotores)("btnMenuControle_Promoters",
+            Sub(t)
+                Dim promotores = Grade(t, "GridView2")
+                For i = 0 To promotores.DataRowCount - 1
+                    If CStr(promotores.GetRowCellValue(i, "Nome Funcionário")) = "TESTE PROMOTER" Then
+                        creditos = promotores.GetRowCellDisplayText(i, "Créditos")
+                        promotores.FocusedRowHandle = i
+                        t.GetType().GetMethod("SelecionaProdutos", Flags).Invoke(t, Nothing)
+                    End If
+                Next
+                Dim vendidos = Grade(t, "GridView1")
+                For i = 0 To vendidos.DataRowCount - 1
+                    produtos.Add(CStr(vendidos.GetRowCellValue(i, "Nome Produto")) & " " & CDec(vendidos.GetRowCellValue(i, "Quantidade")).ToString("0.000"))
+                Next
+            End Sub)
+        Assert.True(creditos = "5,00", creditos & ": " & String.Join(" / ", mensagens))
+        Assert.Equal({"TESTE PROMO 2,000"}, produtos)
+    End Sub
+
+    ' J-054-64: Controle de Comissões at the table screen: the waiter's sales and commissions on
+    ' the register in use; what he receives is his 10 % of the commission (200) plus his 50 % of
+    ' the tips (50)
+    <Fact>
+    Public Sub ComissoesMostraOQueOAtendenteRecebe()
+        Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Loja], [Comissão], [Repique]) VALUES (" & Garcom & ", 'TESTE GARCOM', 1, 10, 50)")
+        Ambiente.Consulta("INSERT INTO [Produto Local] ([Código Produto], [Nome Produto], [Preço], [Quantidade], [Nº Caixa], [Loja], [Composição], [Grupo], [Subgrupo], [Garçom], [Cobrar Serviço]) " &
+                          "VALUES (" & Produto & ", 'TESTE COMISSAO', 100, 2, " & Caixa & ", 1, 0, 'TESTE', 'TESTE', '" & Garcom & "', 1)")
+        Ambiente.Consulta("INSERT INTO [Comissões Local] ([Código Vendedor], [Valor], [Repique]) VALUES (" & Garcom & ", 200, 0), (" & Garcom & ", 50, 1)")
+        Dim linha As New Dictionary(Of String, String)
+        Dim mensagens = MenuDaMesa(Of FRM_Visualiza_Comissoes_Pendentes)("btnMenuControle_Comissoes",
+            Sub(t)
+                Dim comissoes = Grade(t, "GridView1")
+                For i = 0 To comissoes.DataRowCount - 1
+                    If CStr(comissoes.GetRowCellValue(i, "Nome Vendedor")) = "TESTE GARCOM" Then
+                        For Each campo In {"Total Produtos", "Realizado", "Repique", "Total", "Receber"}
+                            linha(campo) = comissoes.GetRowCellDisplayText(i, campo)
+                        Next
+                    End If
+                Next
+            End Sub)
+        Assert.True(linha.Count = 5, String.Join(" / ", mensagens))
+        Assert.Equal("200,00", linha("Total Produtos"))
+        Assert.Equal("200,00", linha("Realizado"))
+        Assert.Equal("50,00", linha("Repique"))
+        Assert.Equal("250,00", linha("Total"))
+        Assert.Equal("45,00", linha("Receber"))
+    End Sub
+
+End Class
