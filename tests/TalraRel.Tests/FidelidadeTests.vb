@@ -86,7 +86,10 @@ Public Class FidelidadeTests
         Dim janela As New Timer With {.Interval = 300}
         AddHandler janela.Tick, Sub()
                                   Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                  If f Is Nothing OrElse CType(Membro(f, "Timer1"), Timer).Enabled OrElse CType(Membro(f, "lblAguarde"), Control).Visible Then Return
+                                  If f Is Nothing OrElse Not CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(f)) Then Return
+                                  Dim carga = TryCast(f.GetType().GetField("_Timer1", Flags)?.GetValue(f), Timer)
+                                  Dim aguarde = TryCast(f.GetType().GetField("_lblAguarde", Flags)?.GetValue(f), Control)
+                                  If (carga IsNot Nothing AndAlso carga.Enabled) OrElse (aguarde IsNot Nothing AndAlso aguarde.Visible) Then Return
                                   janela.Stop()
                                   aberta = True
                                   Try
@@ -162,9 +165,11 @@ Public Class FidelidadeTests
                           "VALUES (" & Produto & ", 'TESTE COMISSAO', 100, 2, " & Caixa & ", 1, 0, 'TESTE', 'TESTE', '" & Garcom & "', 1)")
         Ambiente.Consulta("INSERT INTO [Comissões Local] ([Código Vendedor], [Valor], [Repique]) VALUES (" & Garcom & ", 200, 0), (" & Garcom & ", 50, 1)")
         Dim linha As New Dictionary(Of String, String)
+        Dim vendedores As String = ""
         Dim mensagens = MenuDaMesa(Of FRM_Visualiza_Comissoes_Pendentes)("btnMenuControle_Comissoes",
             Sub(t)
                 Dim comissoes = Grade(t, "GridView1")
+                vendedores = comissoes.DataRowCount & ": " & String.Join(",", Enumerable.Range(0, comissoes.DataRowCount).Select(Function(i) CStr(comissoes.GetRowCellValue(i, "Nome Vendedor"))))
                 For i = 0 To comissoes.DataRowCount - 1
                     If CStr(comissoes.GetRowCellValue(i, "Nome Vendedor")) = "TESTE GARCOM" Then
                         For Each campo In {"Total Produtos", "Realizado", "Repique", "Total", "Receber"}
@@ -173,12 +178,76 @@ Public Class FidelidadeTests
                     End If
                 Next
             End Sub)
-        Assert.True(linha.Count = 5, String.Join(" / ", mensagens))
+        Assert.True(linha.Count = 5, vendedores & ": " & String.Join(" / ", mensagens))
         Assert.Equal("200,00", linha("Total Produtos"))
         Assert.Equal("200,00", linha("Realizado"))
         Assert.Equal("50,00", linha("Repique"))
         Assert.Equal("250,00", linha("Total"))
         Assert.Equal("45,00", linha("Receber"))
+    End Sub
+
+    ' the store's Fidelidade Web settings ([ConfiguracoesFidelidadeWEB]) with the service at this
+    ' machine's port, half a point a real, points valid 90 days; read as the program reads them,
+    ' with the module's licence flag a passed check leaves
+    Private Shared Sub FidelidadeWebConfigurada(ByVal porta As Integer)
+        Ambiente.Consulta("INSERT INTO [ConfiguracoesFidelidadeWEB] ([TokenServico], [RedeNome], [DominioId], [LojaIdFidelidade], [AbrirTelaFidelidadeWebAutomaticamente], [DiasParaConsultarPontos], [EnderecoServico], [ExpiracaoPonto], [FatorConversaoPontoCompra], [FidelidadeWeb], [ImprimirSaldo], [PontoDobroSemanaAniversario], [SaldoPontoRecebimento], [TempoChecagemEnvioPontoPendencia]) " &
+                          "VALUES ('" & Token & "', 'TESTE REDE', 1, " & LojaFidelidade & ", 0, 0, 'http://127.0.0.1:" & porta & "/Fidelidade.svc', 90, 0.5, 1, 1, 0, 0, 0)")
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Config.Licenca_FidelidadeWeb = True
+        FuncoesDados.ClienteEcfNfe.CPF = ""
+    End Sub
+
+    ' the points of a sale of 30,00 for the identified consumer, as a sale's end sends them
+    Private Shared Sub EnviaPontosDaVenda(ByVal venda As Guid)
+        FuncoesDados.ClienteEcfNfe.CPF = Cpf
+        FuncoesDados.ClienteEcfNfe.PontosFidelidade = True
+        TalraRel.FidelidadeWeb.CalcularPontosGanhos(30D)
+        TalraRel.FidelidadeWeb.TrataPontoFidelidade("000964", venda, Now)
+        FuncoesDados.ClienteEcfNfe.CPF = ""
+    End Sub
+
+    ' the consumer's CPF on the identification screen, as the operator types it and continues
+    Private Shared Sub IdentificaConsumidor(ByVal f As FRM_Cadastro_Cliente_ECFNFD)
+        CType(Membro(f, "txtCPF"), Control).Text = Cpf
+        f.GetType().GetMethod("btnMenu_Continua_ItemClick", Flags).Invoke(f, {Nothing, Nothing})
+    End Sub
+
+    ' J-054-66: a sale's points sent to Fidelidade Web (15 for 30,00), then Imprimir Saldo
+    ' Fidelidade at the table screen: the consumer identified by CPF and the balance the service
+    ' keeps for him shown
+    <Fact>
+    Public Sub FidelidadeWebPontosEnviadosESaldoMostrado()
+        Dim servico = Global.FidelidadeWeb.Servico.Iniciar("http://127.0.0.1:" & Porta & "/", Token, pasta)
+        Try
+            FidelidadeWebConfigurada(Porta)
+            EnviaPontosDaVenda(Guid.NewGuid())
+            Dim mensagens = MenuDaMesa(Of FRM_Cadastro_Cliente_ECFNFD)("btnMenuImprimirSaldoFidelidade", AddressOf IdentificaConsumidor)
+            Assert.Contains("CPF: " & Cpf & vbCrLf & "Saldo de Pontos: 15", mensagens)
+        Finally
+            servico.Close()
+        End Try
+        Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [FidelidadeWebFilaReenvio] WHERE [LojaId] = " & LojaFidelidade).Rows.Count)
+    End Sub
+
+    ' J-054-66: with the service out of reach a sale's points wait in the resend queue, and the
+    ' table screen's pending-send list shows this register with the one sale waiting
+    <Fact>
+    Public Sub FidelidadeWebForDoArFicaPendente()
+        ' nothing listens on the port the settings name
+        FidelidadeWebConfigurada(Porta + 1)
+        EnviaPontosDaVenda(Guid.NewGuid())
+        Dim fila = Ambiente.Consulta("SELECT [Identificacao], [Pontos] FROM [FidelidadeWebFilaReenvio] WHERE [LojaId] = " & LojaFidelidade)
+        Assert.Equal(1, fila.Rows.Count)
+        Assert.Equal(15, CInt(fila.Rows(0)("Pontos")))
+        Dim pendentes As New List(Of String)
+        Dim mensagens = MenuDaMesa(Of FRM_Visualiza_Pendencia_Ponto_FidelidadeWeb)("btnMenuVisualizaEnvioPontoPendente",
+            Sub(t)
+                Dim grade = CType(Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                For i = 0 To grade.DataRowCount - 1
+                    pendentes.Add(CStr(grade.GetRowCellValue(i, "Caixa")) & " " & CStr(grade.GetRowCellValue(i, "QuantidadePendente")))
+                Next
+            End Sub)
+        Assert.True(pendentes.Contains("localhost 1"), String.Join(", ", pendentes) & ": " & String.Join(" / ", mensagens))
     End Sub
 
 End Class
