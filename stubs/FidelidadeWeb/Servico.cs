@@ -149,6 +149,8 @@ namespace FidelidadeWeb
             XElement envelope = new XElement(soap + "Envelope", new XAttribute(XNamespace.Xmlns + "s", soap.NamespaceName), new XElement(soap + "Body", corpo));
             byte[] bytes = new UTF8Encoding(false).GetBytes(envelope.ToString(SaveOptions.DisableFormatting));
             contexto.Response.ContentType = "text/xml; charset=utf-8";
+            // each answer closes its connection: no idle connection left for the client to reuse
+            contexto.Response.KeepAlive = false;
             contexto.Response.OutputStream.Write(bytes, 0, bytes.Length);
             contexto.Response.Close();
         }

@@ -19,9 +19,12 @@ Public Class FidelidadeTests
     Private Const Cpf As String = "52998224725"
     Private Const Token As String = "TOKEN-LOJA-964"
     Private Const Porta As Integer = 8751
+    Private Const Cliente As Integer = 99643
+    Private Const ProdutoBalcao As Integer = 996402
 
-    ' operator 1's password as the tests found it
+    ' operator 1's password and the store's loyalty control as the tests found them
     Private ReadOnly senha As Object
+    Private controleFidelidade As Object
     Private ReadOnly pasta As String = IO.Path.Combine(IO.Path.GetTempPath(), "fidelidade-web-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
@@ -38,11 +41,16 @@ Public Class FidelidadeTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Limpa()
         Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = " & If(IsDBNull(senha), "NULL", "'" & CStr(senha).Replace("'", "''") & "'") & " WHERE [Código Funcionário] = 1")
+        If controleFidelidade IsNot Nothing Then Ambiente.Consulta("UPDATE [Configurações Controles] SET [Controle de Fidelidade] = " & If(IsDBNull(controleFidelidade), "NULL", CStr(CInt(controleFidelidade))))
         Config.Licenca_FidelidadeWeb = False
         Config.Config_Fidelidade_FidelidadeWeb = False
         Config.Config_Fidelidade_EnderecoServico = ""
         FuncoesDados.ClienteEcfNfe.CPF = ""
         ComCLS.FrmVenda = Nothing
+        Config.Licenca_NFCe = False
+        Licenca_Fidelidade = False
+        Config.CaixaNumero = "1"
+        Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"})
         Tela.Fim()
         If IO.Directory.Exists(pasta) Then IO.Directory.Delete(pasta, True)
     End Sub
@@ -55,6 +63,9 @@ Public Class FidelidadeTests
                           "DELETE FROM [FidelidadeWebFilaReenvio] WHERE [LojaId] = " & LojaFidelidade & "; " &
                           "DELETE FROM [ConfiguracoesFidelidadeWEB] WHERE [LojaIdFidelidade] = " & LojaFidelidade & "; " &
                           "DELETE FROM [Estoque] WHERE [Código Produto] = 999 AND [Nome Produto] = 'TESTE SERVICO'; " &
+                          "DELETE FROM [Movimentação] WHERE [Código Produto] = " & ProdutoBalcao & "; DELETE FROM [Estoque] WHERE [Código Produto] = " & ProdutoBalcao & "; " &
+                          "DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cliente & "; " &
+                          "DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = " & Caixa & "; DELETE FROM [Caixa] WHERE [Nº Caixa] = " & Caixa & "; DELETE FROM [Recebimentos] WHERE [Nº Caixa] = " & Caixa & "; " &
                           "DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero)
     End Sub
 
@@ -75,6 +86,7 @@ Public Class FidelidadeTests
         Dim senhas As New Timer With {.Interval = 200}
         AddHandler senhas.Tick, Sub()
                                     For Each f In Application.OpenForms.OfType(Of FRM_Senha)().Where(Function(x) x.Visible).ToList()
+                                        If Not vistas.Contains(f) Then vistas.Add(f)
                                         Dim teclado = CType(Membro(f, "ControleTeclado1"), TecladoTouch.ControleTeclado)
                                         For Each digitado In {"1", "4321"}
                                             CType(Membro(teclado, "txtDisplay"), TextBox).Text = digitado
@@ -91,6 +103,7 @@ Public Class FidelidadeTests
                                   Dim aguarde = TryCast(f.GetType().GetField("_lblAguarde", Flags)?.GetValue(f), Control)
                                   If (carga IsNot Nothing AndAlso carga.Enabled) OrElse (aguarde IsNot Nothing AndAlso aguarde.Visible) Then Return
                                   janela.Stop()
+                                  vistas.Add(f)
                                   aberta = True
                                   Try
                                       passos(f)
@@ -118,10 +131,22 @@ Public Class FidelidadeTests
                     m.GetType().GetField("AllowClose", Flags).SetValue(m, True)
                 End Try
             End Sub)
+        Descarta()
         If falha IsNot Nothing Then Throw New Exception(falha.Message & " (mensagens: " & String.Join(" / ", mensagens) & ")", falha)
         Assert.True(aberta, GetType(T).Name & " did not open: " & String.Join(" / ", mensagens))
         Return mensagens
     End Function
+
+    ' the screens the program opened modal and left undisposed, disposed here on this thread and
+    ' not by Mono's finalizer thread
+    Private Shared ReadOnly vistas As New List(Of Form)
+
+    Private Shared Sub Descarta()
+        For Each f In vistas
+            If Not f.IsDisposed Then f.Dispose()
+        Next
+        vistas.Clear()
+    End Sub
 
     Private Shared Function Grade(ByVal tela As Form, ByVal nome As String) As DevExpress.XtraGrid.Views.Grid.GridView
         Return CType(Membro(tela, nome), DevExpress.XtraGrid.Views.Grid.GridView)
@@ -184,6 +209,101 @@ Public Class FidelidadeTests
         Assert.Equal("50,00", linha("Repique"))
         Assert.Equal("250,00", linha("Total"))
         Assert.Equal("45,00", linha("Receber"))
+    End Sub
+
+    ' J-054-65: a loyalty customer with 40 points pays a counter sale at the till (PDV with NFC-e):
+    ' the payment's Fidelidade, the customer chosen by his code, "liquidar pontos" answered yes,
+    ' the operator's password and 15 points: the customer is left with 25, as the program says
+    ' and his record keeps; 50 points, more than he has, are refused with their message
+    <Fact>
+    Public Sub FidelidadePontosLiquidadosNoPagamento()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Telefone], [Nome Cliente], [Fidelidade], [Pontos], [Desconto]) VALUES (" & Cliente & ", 1, '1133996430', 'TESTE FIDELIDADE', 1, '40', 0)")
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos], [Subgrupo], [Não exibir no cardápio], [ExibirComoAdicional]) " &
+                          "VALUES (" & ProdutoBalcao & ", 'TESTE FIDELIDADE', 8, 1, 0, 'F', 0, 0, 100, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 2, 'TESTE SUB964', 0, 0)")
+        ' the till as a passed licence check with NFC-e starts it, on register 964 opened today,
+        ' with the operator's session on this terminal and the store's loyalty control on
+        controleFidelidade = Ambiente.Consulta("SELECT [Controle de Fidelidade] FROM [Configurações Controles]").Rows(0)(0)
+        Ambiente.Consulta("UPDATE [Configurações Controles] SET [Controle de Fidelidade] = 1")
+        Config.Licenca_NFCe = True
+        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Licenca_Office = True
+        Licenca_TerminalServer = "0"
+        Config.CaixaNumero = CStr(Caixa)
+        Licenca_Fidelidade = True
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 50, 'ADMINISTRADOR', 1, " & Caixa & ", '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        ComCLS.FrmVenda = "Balcão"
+        Dim pontos As New Queue(Of String)({"50", "15"})
+        Dim pagamentoAberto As Boolean = False
+        ' the payment: Fidelidade twice (the first time asking more points than the customer has)
+        Dim pagamento As New Timer With {.Interval = 300}
+        AddHandler pagamento.Tick, Sub()
+                                       For Each f In Application.OpenForms.OfType(Of FRM_Pagamento)().Where(Function(x) x.Visible).ToList()
+                                           If Not vistas.Contains(f) Then vistas.Add(f)
+                                           pagamento.Stop()
+                                           pagamentoAberto = True
+                                           Try
+                                               Tela.Clica(f, "btnMenuFidelidade")
+                                               Tela.Clica(f, "btnMenuFidelidade")
+                                           Finally
+                                               f.GetType().GetField("AllowClose", Flags).SetValue(f, True)
+                                               f.Close()
+                                           End Try
+                                       Next
+                                   End Sub
+        ' the customer by his code (Continua searches, then takes him), the password, the points
+        Dim telas As New Timer With {.Interval = 200}
+        AddHandler telas.Tick, Sub()
+                                   For Each f In Application.OpenForms.OfType(Of FRM_Pagamento_Escolha_Cliente)().Where(Function(x) x.Visible AndAlso CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(x))).ToList()
+                                       If Not vistas.Contains(f) Then vistas.Add(f)
+                                       CType(Membro(f, "txtBusca"), Control).Text = CStr(Cliente)
+                                       Tela.Clica(f, "btnMenuContinua")
+                                       If f.Visible Then Tela.Clica(f, "btnMenuContinua")
+                                   Next
+                                   For Each f In Application.OpenForms.OfType(Of FRM_Senha)().Where(Function(x) x.Visible).ToList()
+                                       If Not vistas.Contains(f) Then vistas.Add(f)
+                                       Dim teclado = CType(Membro(f, "ControleTeclado1"), TecladoTouch.ControleTeclado)
+                                       For Each digitado In {"1", "4321"}
+                                           CType(Membro(teclado, "txtDisplay"), TextBox).Text = digitado
+                                           GetType(TecladoTouch.ControleTeclado).GetMethod("btEnter", Flags).Invoke(teclado, Nothing)
+                                       Next
+                                   Next
+                                   For Each f In Application.OpenForms.OfType(Of FRM_InputDados_Padrao)().Where(Function(x) x.Visible AndAlso CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(x))).ToList()
+                                       If Not vistas.Contains(f) Then vistas.Add(f)
+                                       If pontos.Count = 0 Then Return
+                                       CType(Membro(f, "txtInput"), Control).Text = pontos.Dequeue()
+                                       f.GetType().GetMethod("EnterInput", Flags).Invoke(f, Nothing)
+                                   Next
+                               End Sub
+        Tela.Respostas("Deseja liquidar pontos agora") = 0
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
+            Sub(t)
+                Dim digita = Sub(texto As String)
+                                 If texto IsNot Nothing Then CType(Membro(t, "txtInputDado"), Control).Text = texto
+                                 If texto <> "" AndAlso CType(Membro(t, "lblOperacoes"), Control).Text = "Código" Then t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
+                                 t.AnalisaEnter(False)
+                                 Application.DoEvents()
+                             End Sub
+                Try
+                    digita(CStr(ProdutoBalcao))
+                    digita(Nothing)
+                    telas.Start()
+                    pagamento.Start()
+                    digita("")
+                Finally
+                    pagamento.Dispose()
+                    telas.Dispose()
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Descarta()
+        Assert.True(pagamentoAberto, String.Join(" / ", mensagens))
+        Assert.Contains("O cliente nao possui essa quantidade de pontos !", mensagens)
+        ' the balance as the customer's record keeps it (25.0000)
+        Assert.True(mensagens.Any(Function(m) Text.RegularExpressions.Regex.IsMatch(m, "^O cliente ficou com 25([.,]0+)? pontos\.$")), String.Join(" / ", mensagens))
+        Assert.Equal(25D, CDec(Ambiente.Consulta("SELECT CAST([Pontos] AS decimal(18,4)) FROM [Clientes] WHERE [Código Cliente] = " & Cliente).Rows(0)(0)))
     End Sub
 
     ' the store's Fidelidade Web settings ([ConfiguracoesFidelidadeWEB]) with the service at this
