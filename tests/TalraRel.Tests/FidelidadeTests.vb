@@ -1,3 +1,4 @@
+Imports System.Data
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
@@ -18,13 +19,15 @@ Public Class FidelidadeTests
     Private Const LojaFidelidade As Integer = 964
     Private Const Cpf As String = "52998224725"
     Private Const Token As String = "TOKEN-LOJA-964"
-    Private Const Porta As Integer = 8751
+    ' the test's own loyalty service (start runs the program's on 8751); nothing listens on the next
+    Private Const Porta As Integer = 8756
     Private Const Cliente As Integer = 99643
     Private Const ProdutoBalcao As Integer = 996402
 
     ' operator 1's password and the store's loyalty control as the tests found them
     Private ReadOnly senha As Object
     Private controleFidelidade As Object
+    Private configuracaoWeb As DataRow
     Private ReadOnly pasta As String = IO.Path.Combine(IO.Path.GetTempPath(), "fidelidade-web-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
@@ -41,6 +44,11 @@ Public Class FidelidadeTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Limpa()
         Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = " & If(IsDBNull(senha), "NULL", "'" & CStr(senha).Replace("'", "''") & "'") & " WHERE [Código Funcionário] = 1")
+        If configuracaoWeb IsNot Nothing Then
+            Dim valor = Function(c As String) If(IsDBNull(configuracaoWeb(c)), "NULL", "'" & Convert.ToString(configuracaoWeb(c), Globalization.CultureInfo.InvariantCulture).Replace("'", "''") & "'")
+            Ambiente.Consulta("UPDATE [ConfiguracoesFidelidadeWEB] SET [TokenServico] = " & valor("TokenServico") & ", [LojaIdFidelidade] = " & valor("LojaIdFidelidade") & ", [EnderecoServico] = " & valor("EnderecoServico") &
+                              ", [ExpiracaoPonto] = " & valor("ExpiracaoPonto") & ", [FatorConversaoPontoCompra] = " & valor("FatorConversaoPontoCompra") & ", [FidelidadeWeb] = " & If(CBool(configuracaoWeb("FidelidadeWeb")), "1", "0") & ", [ImprimirSaldo] = " & If(CBool(configuracaoWeb("ImprimirSaldo")), "1", "0"))
+        End If
         If controleFidelidade IsNot Nothing Then Ambiente.Consulta("UPDATE [Configurações Controles] SET [Controle de Fidelidade] = " & If(IsDBNull(controleFidelidade), "NULL", CStr(CInt(controleFidelidade))))
         Config.Licenca_FidelidadeWeb = False
         Config.Config_Fidelidade_FidelidadeWeb = False
@@ -61,7 +69,6 @@ Public Class FidelidadeTests
                           "DELETE FROM [Comissões Local] WHERE [Código Vendedor] = " & Garcom & "; " &
                           "DELETE FROM [Funcionários] WHERE [Código Funcionário] IN (" & Promotor & ", " & Garcom & "); " &
                           "DELETE FROM [FidelidadeWebFilaReenvio] WHERE [LojaId] = " & LojaFidelidade & "; " &
-                          "DELETE FROM [ConfiguracoesFidelidadeWEB] WHERE [LojaIdFidelidade] = " & LojaFidelidade & "; " &
                           "DELETE FROM [Estoque] WHERE [Código Produto] = 999 AND [Nome Produto] = 'TESTE SERVICO'; " &
                           "DELETE FROM [Movimentação] WHERE [Código Produto] = " & ProdutoBalcao & "; DELETE FROM [Estoque] WHERE [Código Produto] = " & ProdutoBalcao & "; " &
                           "DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cliente & "; " &
@@ -306,12 +313,14 @@ Public Class FidelidadeTests
         Assert.Equal(25D, CDec(Ambiente.Consulta("SELECT CAST([Pontos] AS decimal(18,4)) FROM [Clientes] WHERE [Código Cliente] = " & Cliente).Rows(0)(0)))
     End Sub
 
-    ' the store's Fidelidade Web settings ([ConfiguracoesFidelidadeWEB]) with the service at this
-    ' machine's port, half a point a real, points valid 90 days; read as the program reads them,
+    ' the store's Fidelidade Web settings ([ConfiguracoesFidelidadeWEB], its row as the schema seeds
+    ' it) turned on with the service at this machine's port, half a point a real, points valid 90
+    ' days; read as the program reads them,
     ' with the module's licence flag a passed check leaves
-    Private Shared Sub FidelidadeWebConfigurada(ByVal porta As Integer)
-        Ambiente.Consulta("INSERT INTO [ConfiguracoesFidelidadeWEB] ([TokenServico], [RedeNome], [DominioId], [LojaIdFidelidade], [AbrirTelaFidelidadeWebAutomaticamente], [DiasParaConsultarPontos], [EnderecoServico], [ExpiracaoPonto], [FatorConversaoPontoCompra], [FidelidadeWeb], [ImprimirSaldo], [PontoDobroSemanaAniversario], [SaldoPontoRecebimento], [TempoChecagemEnvioPontoPendencia]) " &
-                          "VALUES ('" & Token & "', 'TESTE REDE', 1, " & LojaFidelidade & ", 0, 0, 'http://127.0.0.1:" & porta & "/Fidelidade.svc', 90, 0.5, 1, 1, 0, 0, 0)")
+    Private Sub FidelidadeWebConfigurada(ByVal porta As Integer)
+        configuracaoWeb = Ambiente.Consulta("SELECT TOP 1 * FROM [ConfiguracoesFidelidadeWEB]").Rows(0)
+        Ambiente.Consulta("UPDATE [ConfiguracoesFidelidadeWEB] SET [TokenServico] = '" & Token & "', [LojaIdFidelidade] = " & LojaFidelidade & ", [EnderecoServico] = 'http://127.0.0.1:" & porta & "/Fidelidade.svc', " &
+                          "[ExpiracaoPonto] = 90, [FatorConversaoPontoCompra] = 0.5, [FidelidadeWeb] = 1, [ImprimirSaldo] = 1")
         Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
         Config.Licenca_FidelidadeWeb = True
         FuncoesDados.ClienteEcfNfe.CPF = ""
@@ -347,6 +356,26 @@ Public Class FidelidadeTests
             servico.Close()
         End Try
         Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [FidelidadeWebFilaReenvio] WHERE [LojaId] = " & LojaFidelidade).Rows.Count)
+    End Sub
+
+    ' J-054-66: a cancelled sale's points reversed on Fidelidade Web (the balance back to 0); a
+    ' second reversal finds no points left to reverse; with the service out of reach the answer
+    ' sends the sale to the resend queue (as its callers queue it)
+    <Fact>
+    Public Sub FidelidadeWebEstornoDosPontos()
+        Dim venda = Guid.NewGuid()
+        Dim servico = Global.FidelidadeWeb.Servico.Iniciar("http://127.0.0.1:" & Porta & "/", Token, pasta)
+        Try
+            FidelidadeWebConfigurada(Porta)
+            EnviaPontosDaVenda(venda)
+            Assert.Equal(FidelidadeWebClasses.TipoRetornoEnum.EstornarLancamento_Sucesso, TalraRel.FidelidadeWeb.EstornoPontoFidelidade(venda, Cpf))
+            TalraRel.FidelidadeWeb.CarregarPontoFidelidade(Cpf, False)
+            Assert.Equal(0, TalraRel.FidelidadeWeb.saldoCliente.ConsultarSaldoResult.Objeto.Ponto.PontosAtuais)
+            Assert.Equal(FidelidadeWebClasses.TipoRetornoEnum.EstornarLancamento_Falha_NaoPossuiPontosLancados, TalraRel.FidelidadeWeb.EstornoPontoFidelidade(venda, Cpf))
+        Finally
+            servico.Close()
+        End Try
+        Assert.Equal(FidelidadeWebClasses.TipoRetornoEnum.ResgatarPontoFalha_VendaMigradaFilaEnvio, TalraRel.FidelidadeWeb.EstornoPontoFidelidade(venda, Cpf))
     End Sub
 
     ' J-054-66: with the service out of reach a sale's points wait in the resend queue, and the
