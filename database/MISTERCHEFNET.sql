@@ -5907,7 +5907,9 @@ CREATE TABLE [Produto Local] (
 [Preço Compra] decimal(18,4) NULL,
 [Pesável] bit NULL,
 [Dividido por] decimal(18,4) NULL,
-[Não Exibir no Cardápio] bit NULL
+[Não Exibir no Cardápio] bit NULL,
+[Loja Cliente] decimal(18,4) NULL,
+[Pontos] decimal(18,4) NULL
 )
 GO
 CREATE TABLE [Produto Marketing] (

@@ -71,7 +71,7 @@ Public Class FidelidadeTests
                           "DELETE FROM [FidelidadeWebFilaReenvio] WHERE [LojaId] = " & LojaFidelidade & "; " &
                           "DELETE FROM [Estoque] WHERE [Código Produto] = 999 AND [Nome Produto] = 'TESTE SERVICO'; " &
                           "DELETE FROM [Movimentação] WHERE [Código Produto] = " & ProdutoBalcao & "; DELETE FROM [Estoque] WHERE [Código Produto] = " & ProdutoBalcao & "; " &
-                          "DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cliente & "; " &
+                          "DELETE FROM [Clientes] WHERE [Código Cliente] IN (" & Cliente & ", " & (Cliente + 1) & "); DELETE FROM [Produto Local] WHERE [Código Produto] = " & ProdutoBalcao & "; " &
                           "DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = " & Caixa & "; DELETE FROM [Caixa] WHERE [Nº Caixa] = " & Caixa & "; DELETE FROM [Recebimentos] WHERE [Nº Caixa] = " & Caixa & "; " &
                           "DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero)
     End Sub
@@ -311,6 +311,26 @@ Public Class FidelidadeTests
         ' the balance as the customer's record keeps it (25.0000)
         Assert.True(mensagens.Any(Function(m) Text.RegularExpressions.Regex.IsMatch(m, "^O cliente ficou com 25([.,]0+)? pontos\.$")), String.Join(" / ", mensagens))
         Assert.Equal(25D, CDec(Ambiente.Consulta("SELECT CAST([Pontos] AS decimal(18,4)) FROM [Clientes] WHERE [Código Cliente] = " & Cliente).Rows(0)(0)))
+    End Sub
+
+    ' J-054-65: a closed receipt's points (its items' points times their quantities) credited to
+    ' its loyalty customer, as the end of a payment does (054's driver's receipt calls it so); a
+    ' customer not in the loyalty programme gets none
+    <Fact>
+    Public Sub FidelidadePontosDaVendaCreditados()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Fidelidade], [Pontos]) VALUES (" & Cliente & ", 1, 'TESTE FIDELIDADE', '1', '40'), (" & (Cliente + 1) & ", 1, 'TESTE SEM FIDELIDADE', '0', '40')")
+        Ambiente.Consulta("INSERT INTO [Produto Local] ([Código Produto], [Nome Produto], [Preço], [Quantidade], [Nº Cupom], [Nº Caixa], [Loja], [Composição], [Código Cliente], [Loja Cliente], [Pontos]) VALUES " &
+                          "(" & ProdutoBalcao & ", 'TESTE FIDELIDADE', 8, 3, 99643, " & Caixa & ", 1, 0, " & Cliente & ", 1, 2), " &
+                          "(" & ProdutoBalcao & ", 'TESTE FIDELIDADE', 8, 1, 99643, " & Caixa & ", 1, 0, " & (Cliente + 1) & ", 1, 5)")
+        Config.Config_Controle_Fidelidade = True
+        Try
+            Assert.True(ComCLS.PontoColocaCliente(Config.ConexaoDadosLocal, Config.ConexaoDados, "99643", CStr(Caixa), Config.ConfigDataCaixa, "1", True, True, Config.ServidorDados, False, True))
+        Finally
+            Config.Config_Controle_Fidelidade = False
+        End Try
+        Dim pontos = Ambiente.Consulta("SELECT CAST([Pontos] AS decimal(18,4)) FROM [Clientes] WHERE [Código Cliente] IN (" & Cliente & ", " & (Cliente + 1) & ") ORDER BY [Código Cliente]")
+        Assert.Equal(46D, CDec(pontos.Rows(0)(0)))
+        Assert.Equal(40D, CDec(pontos.Rows(1)(0)))
     End Sub
 
     ' the store's Fidelidade Web settings ([ConfiguracoesFidelidadeWEB], its row as the schema seeds
