@@ -29,7 +29,8 @@ CREATE PROCEDURE [Visualiza_Produtos_Select]
 @Loja int = NULL
 AS
 -- @CodigoVendedor 0: the products every seller sold
-SELECT V.[Grupo], V.[Subgrupo], V.[Código Produto], V.[Nome Produto], SUM(V.[Quantidade]) AS [Quantidade], MAX(E.[Quantidade Estoque]) AS [Estoque], MAX(E.[Unidade]) AS [Unidade]
+SELECT V.[Grupo], V.[Subgrupo], V.[Código Produto], V.[Nome Produto], SUM(V.[Quantidade]) AS [Quantidade], MAX(E.[Quantidade Estoque]) AS [Estoque], MAX(E.[Unidade]) AS [Unidade],
+CAST(MAX(CAST(ISNULL(V.[Cobrar Serviço], 0) AS int)) AS bit) AS [Cobrar Serviço]
 FROM [Visualiza Produtos Vendidos] V LEFT JOIN [Estoque] E ON E.[Código Produto] = V.[Código Produto] AND E.[Loja] = @Loja
 WHERE (ISNULL(@CodigoVendedor, 0) = 0 OR V.[Garçom] = CAST(@CodigoVendedor AS varchar(20)))
 GROUP BY V.[Grupo], V.[Subgrupo], V.[Código Produto], V.[Nome Produto]

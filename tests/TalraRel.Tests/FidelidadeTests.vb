@@ -198,6 +198,7 @@ Public Class FidelidadeTests
         Ambiente.Consulta("INSERT INTO [Comissões Local] ([Código Vendedor], [Valor], [Repique]) VALUES (" & Garcom & ", 200, 0), (" & Garcom & ", 50, 1)")
         Dim linha As New Dictionary(Of String, String)
         Dim vendedores As String = ""
+        Dim servico As Object = Nothing
         Dim mensagens = MenuDaMesa(Of FRM_Visualiza_Comissoes_Pendentes)("btnMenuControle_Comissoes",
             Sub(t)
                 Dim comissoes = Grade(t, "GridView1")
@@ -206,6 +207,13 @@ Public Class FidelidadeTests
                     If CStr(comissoes.GetRowCellValue(i, "Nome Vendedor")) = "TESTE GARCOM" Then
                         For Each campo In {"Total Produtos", "Realizado", "Repique", "Total", "Receber"}
                             linha(campo) = comissoes.GetRowCellDisplayText(i, campo)
+                        Next
+                        ' his products, the service charged on them
+                        comissoes.FocusedRowHandle = i
+                        t.GetType().GetMethod("SelecionaProdutos", Flags).Invoke(t, Nothing)
+                        Dim produtos = Grade(t, "GridView2")
+                        For p = 0 To produtos.DataRowCount - 1
+                            If CStr(produtos.GetRowCellValue(p, "Nome Produto")) = "TESTE COMISSAO" Then servico = produtos.GetRowCellValue(p, "Cobrar Serviço")
                         Next
                     End If
                 Next
@@ -216,6 +224,7 @@ Public Class FidelidadeTests
         Assert.Equal("50,00", linha("Repique"))
         Assert.Equal("250,00", linha("Total"))
         Assert.Equal("45,00", linha("Receber"))
+        Assert.True(servico IsNot Nothing AndAlso CBool(servico), "Cobrar Serviço: " & Convert.ToString(servico))
     End Sub
 
     ' J-054-65: a loyalty customer with 40 points pays a counter sale at the till (PDV with NFC-e):
