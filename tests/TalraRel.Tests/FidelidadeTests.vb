@@ -160,7 +160,8 @@ Public Class FidelidadeTests
     End Function
 
     ' J-054-64: Controle de Promoters at the table screen: the promoter of store 1 with the credits
-    ' of what he sold on the register in use, and the products he sold
+    ' of what he sold on the register in use, and the products he sold; F2 prints the credits on
+    ' the till printer (its spool file)
     <Fact>
     Public Sub PromotoresMostraCreditosDoPromotor()
         Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Loja]) VALUES (" & Promotor & ", 'TESTE PROMOTER', 1)")
@@ -168,6 +169,9 @@ Public Class FidelidadeTests
                           "VALUES (" & Produto & ", 'TESTE PROMO', 10, 2, " & Caixa & ", 1, 0, 'TESTE', 'TESTE', '" & Promotor & "', " & Promotor & ", 5)")
         Dim creditos As String = Nothing
         Dim produtos As New List(Of String)
+        Dim spool = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/Spool")
+        IO.Directory.CreateDirectory(spool)
+        Dim antes = IO.Directory.GetFiles(spool)
         Dim mensagens = MenuDaMesa(Of FRM_Visualiza_Promotores)("btnMenuControle_Promoters",
             Sub(t)
                 Dim promotores = Grade(t, "GridView2")
@@ -182,9 +186,14 @@ Public Class FidelidadeTests
                 For i = 0 To vendidos.DataRowCount - 1
                     produtos.Add(CStr(vendidos.GetRowCellValue(i, "Nome Produto")) & " " & CDec(vendidos.GetRowCellValue(i, "Quantidade")).ToString("0.000"))
                 Next
+                Tela.Clica(t, "btnMenuImprime")
             End Sub)
         Assert.True(creditos = "5,00", creditos & ": " & String.Join(" / ", mensagens))
         Assert.Equal({"TESTE PROMO 2,000"}, produtos)
+        Assert.Contains("Impresso OK!", mensagens)
+        Dim impresso = IO.Directory.GetFiles(spool).Except(antes).Select(Function(f) IO.File.ReadAllText(f, Text.Encoding.Default)).FirstOrDefault(Function(x) x.Contains("PROMOTERS"))
+        Assert.True(impresso IsNot Nothing, String.Join(" / ", mensagens))
+        Assert.Matches("TESTE PROMOTER +5,00", impresso)
     End Sub
 
     ' J-054-64: Controle de Comissões at the table screen: the waiter's sales and commissions on
