@@ -5,9 +5,10 @@ Imports Xunit
 
 ''' <summary>
 ''' Promoters and commissions (J-054-64), local loyalty points (J-054-65) and Fidelidade Web
-''' (J-054-66), each from its sale screen's menu item, behind the licence check, on rows the test
-''' seeds: a register in use on this computer (its sales read through the linked server, as the
-''' screens read each register's), promoters and waiters of store 1, loyalty customers.
+''' (J-054-66), each from its sale screen's menu item behind the licence check, and the rules they
+''' rest on through the routines those screens call, on rows the test seeds: a register in use on
+''' this computer (its sales read through the linked server, as the screens read each register's),
+''' promoters and waiters of store 1, loyalty customers.
 ''' </summary>
 Public Class FidelidadeTests
     Implements IDisposable
@@ -35,9 +36,9 @@ Public Class FidelidadeTests
         senha = Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 1").Rows(0)(0)
         Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & ComSEG.CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
         Limpa()
-        ' the register in use on this computer, whose own database the screens read
         ' the service product (999) the table screen needs, where the store lacks it
         Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 999 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (999, 'TESTE SERVICO', 10, 1, 'F', 'UN')")
+        ' the register in use on this computer, whose own database the screens read
         Ambiente.Consulta("INSERT INTO [Caixas em Uso] ([Nome Caixa], [Numero Caixa], [Loja], [Data Caixa], [Em Processo]) VALUES ('localhost', " & Caixa & ", 1, GETDATE(), 0)")
     End Sub
 
