@@ -98,8 +98,10 @@ Namespace ClassesMisterChefNet.Configuracoes
         PafEcf = 92
         MENU_DIGITAL = 93
         SELF_ORDER = 94
-        MODECFESAT = 95
-        ModeloPaf = 96
+        ' the SAT and NFC-e modes under the names the touch screen tests them by (the counter
+        ' screen tests the same two as 11 and 5)
+        MODECFESAT = SAT
+        ModeloPaf = NFCe
         TefDedicado = 97
         ModoFiscal = 98
         ModoFiscalSAT = 99
