@@ -12,6 +12,8 @@ Public Class Vendas5Tests
     Private Const Produto1 As Integer = 992851
     Private Const Produto2 As Integer = 992852
     Private Const Caixa As String = "57"
+    Private Const Mesa As Integer = 957
+    Private Const ContadorPai As Integer = 9570001
 
     Public Sub New()
         Tela.Retaguarda()
@@ -24,10 +26,11 @@ Public Class Vendas5Tests
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & "); " &
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR [MESA] = " & Mesa & "; " &
+                          "DELETE FROM [itenshappyhour] WHERE [MESA] = " & Mesa & "; DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa & "; " &
                           "DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
                           "DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = " & Caixa & "; " &
-                          "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")")
+                          "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR [Nome Produto] = 'TESTE VENDAS5 SERVICO'")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -83,6 +86,64 @@ Public Class Vendas5Tests
         Assert.True(itens = 2, itens & ": " & String.Join(" / ", mensagens))
         Dim linhas = Ambiente.Consulta("SELECT [Código Produto] FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") AND [MESA] = " & -CInt(Config.TerminalNumero) & " ORDER BY [Código Produto]")
         Assert.Equal({CDbl(Produto1), CDbl(Produto2)}, linhas.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(0))))
+    End Sub
+
+    ' J-054-76: a table whose item earned two happy-hour bonus items (ItensHappyHour): entering
+    ' the table shows them (FRM_SelecionarHappyHour), and OK delivers both on the table, which
+    ' leaves none to deliver
+    <Fact>
+    Public Sub HappyHourEntregueNaMesa()
+        ' the service product (999) of the table screen, where the store lacks it
+        Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 999 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (999, 'TESTE VENDAS5 SERVICO', 10, 1, 'F', 'UN')")
+        Ambiente.Consulta("INSERT INTO [itenshappyhour] ([ContadorUnico], [MESA], [CodProdutoHappyHour], [QTDDISPONIVEL], [QtdOriginal], [codloja], [CodProdutoPai]) VALUES (" & ContadorPai & ", " & Mesa & ", " & Produto2 & ", 2, 2, 1, " & Produto1 & ")")
+        ComCLS.FrmVenda = "Mesa"
+        Licenca_TerminalServer = "0"
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Dim listados As New List(Of String)
+        ' the bonus window, answered with OK as the operator does
+        Dim bonus As New Timer With {.Interval = 200}
+        AddHandler bonus.Tick, Sub()
+                                   Dim f = Application.OpenForms.OfType(Of FRM_SelecionarHappyHour)().FirstOrDefault()
+                                   If f Is Nothing OrElse Not f.Visible OrElse Not CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(f)) Then Return
+                                   bonus.Stop()
+                                   Dim grade = CType(Membro(f, "gvItens"), DevExpress.XtraGrid.Views.Grid.GridView)
+                                   For i = 0 To grade.DataRowCount - 1
+                                       listados.Add(CType(grade.GetRow(i), ItensHappyHour).NomeProduto)
+                                   Next
+                                   CType(Membro(f, "btnOK"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                               End Sub
+        bonus.Start()
+        Dim mensagens As List(Of String)
+        Try
+            mensagens = Tela.Abre(Of FRM_Vendas_Cartao_Consumo)(Sub() FuncoesDados.FrmVendaCartao(Nothing, False),
+                Sub(t)
+                    Try
+                        ' the screen is shown while its load still runs: wait for the table prompt
+                        Dim ate = Date.Now.AddSeconds(20)
+                        While CType(Membro(t, "lblOperacoes"), Control).Text <> "Mesa" AndAlso Date.Now < ate
+                            Application.DoEvents()
+                            Threading.Thread.Sleep(50)
+                        End While
+                        CType(Membro(t, "txtInputDado"), Control).Text = CStr(Mesa)
+                        t.AnalisaEnter(False)
+                        Application.DoEvents()
+                        ' an empty Enter ends the order
+                        t.AnalisaEnter(False)
+                        Application.DoEvents()
+                    Finally
+                        t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                    End Try
+                End Sub)
+        Finally
+            bonus.Dispose()
+        End Try
+        Assert.True(listados.SequenceEqual({"TESTE VENDAS5 " & Produto2}), String.Join(", ", listados) & ": " & String.Join(" / ", mensagens))
+        Dim itens = Ambiente.Consulta("SELECT [Código Produto], [Quantidade] FROM [Movimentação] WHERE [MESA] = " & Mesa & " AND [Código Produto] = " & Produto2)
+        Assert.True(itens.Rows.Count = 1, String.Join(" / ", mensagens))
+        Assert.Equal(2D, CDec(itens.Rows(0)("Quantidade")))
+        Assert.Equal(0D, CDec(Ambiente.Consulta("SELECT [QTDDISPONIVEL] FROM [itenshappyhour] WHERE [MESA] = " & Mesa).Rows(0)(0)))
     End Sub
 
 End Class
