@@ -7145,9 +7145,14 @@ GO
 CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Cliente]
 @Campo_BD varchar(255) = NULL,
 @Texto_Busca varchar(255) = NULL,
-@Loja int = NULL
+@Loja int = NULL,
+@NomeCampo varchar(255) = NULL,
+@Busca varchar(255) = NULL
 AS
 -- the store's customers, or those whose column named in @Campo_BD holds @Texto_Busca
+-- (the order screens name them @NomeCampo and @Busca)
+SET @Campo_BD = ISNULL(@Campo_BD, @NomeCampo)
+SET @Texto_Busca = ISNULL(@Texto_Busca, @Busca)
 SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 AND (@Campo_BD IS NULL
 OR (@Campo_BD = 'Código Cliente' AND [Código Cliente] = @Texto_Busca)

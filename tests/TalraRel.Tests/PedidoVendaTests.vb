@@ -18,7 +18,7 @@ Public Class PedidoVendaTests
         Limpa()
         ' the delivery fee product (997) the order screen needs, where the store lacks it
         Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 997 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (997, 'TESTE PEDIDO TAXA', 1, 1, 'F', 'UN')")
-        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Telefone], [Nome Cliente], [Endereço], [Numero], [Bairro], [Taxa Entrega]) VALUES (" & Cliente & ", 1, '1133992871', 'TESTE PEDIDO CLIENTE', 'RUA TESTE', 10, 'TESTE BAIRRO', 0)")
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Telefone], [Nome Cliente], [Endereço], [Numero], [Bairro], [Taxa Entrega], [CEP], [Cidade], [Estado], [CPF], [Inscrição Estadual], [Complemento], [DDD], [e-mail]) VALUES (" & Cliente & ", 1, '1133992871', 'TESTE PEDIDO CLIENTE', 'RUA TESTE', 10, 'TESTE BAIRRO', 0, '01001000', 'SAO PAULO', 'SP', '11144477735', '', 'CASA', '11', 'cliente@loja.example')")
         For Each p In {Produto1, Produto2}
             Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Grupo], [Subgrupo], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
                               "VALUES (" & p & ", 'TESTE PEDIDO " & If(p = Produto1, "CAFE", "SUCO") & "', 'TESTE PEDIDO BEBIDAS', 'TESTE PEDIDO FRIAS', " & If(p = Produto1, "10", "2.5") & ", 1, 0, 'F', 0, 0, 100, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
@@ -33,6 +33,7 @@ Public Class PedidoVendaTests
 
     Private Shared Sub Limpa()
         Ambiente.Consulta("DELETE FROM [pedido_item] WHERE [ID_PEDIDO] IN (SELECT [ID_PEDIDO] FROM [pedido] WHERE [ID_CLIENTE] = " & Cliente & " AND [ID_LOJA] = 1) AND [ID_LOJA] = 1; " &
+                          "DELETE FROM [pedido_nf] WHERE [ID_PEDIDO] IN (SELECT [ID_PEDIDO] FROM [pedido] WHERE [ID_CLIENTE] = " & Cliente & " AND [ID_LOJA] = 1) AND [Código Loja] = 1; " &
                           "DELETE FROM [DAV_EMITIDOS] WHERE [NM_ADQUIRENTE] = 'TESTE PEDIDO CLIENTE'; " &
                           "DELETE FROM [pedido] WHERE [ID_CLIENTE] = " & Cliente & " AND [ID_LOJA] = 1; " &
                           "DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cliente & "; " &
@@ -89,6 +90,58 @@ Public Class PedidoVendaTests
         Dim itens = Ambiente.Consulta("SELECT [ID_PRODUTO], [Quantidade] FROM [pedido_item] WHERE [ID_PEDIDO] = " & pedido.Rows(0)(0) & " AND [ID_LOJA] = 1 ORDER BY [ID_PRODUTO]")
         Assert.Equal({CDbl(Produto1), CDbl(Produto2)}, itens.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(0))))
         Assert.Equal({3D, 3D}, itens.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(1))))
+    End Sub
+
+    ' J-054-71 Vendas ▸ Faturar Pedido: a released order found by its number shows its items and
+    ' can be invoiced; invoicing it issues its notes (the store's printed NFD, as it issues no
+    ' NF-e), shows them and closes the order
+    <Fact>
+    Public Sub PedidoFaturado()
+        Dim numero = CInt(Ambiente.Consulta("Execute PEDIDO_INSERT 1, " & Cliente & ", 0, 0, 0, '" & Date.Today.ToString("yyyy-MM-dd") & "', NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, '" & Date.Today.ToString("yyyy-MM-dd") & "', 'ADMINISTRADOR', 1, '" & Guid.NewGuid().ToString() & "'").Rows(0)(0))
+        For Each p In {Produto1, Produto2}
+            Ambiente.Consulta("Execute PEDIDO_ITEM_INSERT " & numero & ", 1, " & p & ", 2, 0, 0, 'ADMINISTRADOR', 1, 0, 0, NULL, NULL")
+        Next
+        Ambiente.Consulta("UPDATE [pedido] SET [STATUS] = 1, [FATURA_DATA_ATUAL] = 1 WHERE [ID_PEDIDO] = " & numero & " AND [ID_LOJA] = 1 AND [SEQ_ITEM_PEDIDO] IS NULL")
+        Dim itensNaTela As Integer = -1
+        Dim faturar As Boolean
+        ' the invoiced order's notes window, closed with OK as the operator does
+        Dim notasMostradas As Boolean
+        Dim nome As String = ""
+        Dim visualiza As New Timer With {.Interval = 200}
+        AddHandler visualiza.Tick, Sub()
+                                       Dim f = Application.OpenForms.OfType(Of FRM_Visualiza_Notas)().FirstOrDefault()
+                                       If f Is Nothing OrElse Not f.Visible OrElse Not CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(f)) Then Return
+                                       visualiza.Stop()
+                                       notasMostradas = True
+                                       CType(Membro(f, "btnOk"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                                   End Sub
+        visualiza.Start()
+        Dim mensagens As List(Of String)
+        Try
+        mensagens = Tela.Abre(Of FRM_Faturamento)(Sub() FuncoesDados.TelaFaturarPedido(False, False, Nothing),
+            Sub(t)
+                Try
+                    CType(Membro(t, "txtInputDado"), Control).Text = CStr(numero)
+                    t.GetType().GetMethod("AnalisaEnter", Flags).Invoke(t, Nothing)
+                    Application.DoEvents()
+                    itensNaTela = CType(Membro(t, "lstItens"), ListView).Items.Count
+                    nome = CType(Membro(t, "txtNome"), Control).Text
+                    faturar = CType(Membro(t, "btnMenuFaturar"), DevExpress.XtraBars.BarItem).Enabled
+                    Tela.Clica(t, "btnMenuFaturar")
+                Finally
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Finally
+            visualiza.Dispose()
+        End Try
+        Assert.True(itensNaTela = 2, itensNaTela & ": " & String.Join(" / ", mensagens))
+        Assert.True(faturar, String.Join(" / ", mensagens))
+        Assert.Equal("TESTE PEDIDO CLIENTE", nome)
+        Dim status = Ambiente.Consulta("SELECT [STATUS] FROM [pedido] WHERE [ID_PEDIDO] = " & numero & " AND [ID_LOJA] = 1 AND [SEQ_ITEM_PEDIDO] IS NULL AND [ID_IDENT] IS NULL AND [ID_PAGAMENTO] IS NULL")
+        ' invoiced whole, the order is closed
+        Assert.True(CInt(status.Rows(0)(0)) = StatusPedido.Encerrado, status.Rows(0)(0) & ": " & String.Join(" / ", mensagens))
+        Assert.True(notasMostradas, String.Join(" / ", mensagens))
     End Sub
 
 End Class
