@@ -7147,9 +7147,14 @@ GO
 CREATE PROCEDURE [Cadastro_Portaria_Seleciona_Cliente]
 @Campo_BD varchar(255) = NULL,
 @Texto_Busca varchar(255) = NULL,
-@Loja int = NULL
+@Loja int = NULL,
+@NomeCampo varchar(255) = NULL,
+@Busca varchar(255) = NULL
 AS
 -- the store's customers, or those whose column named in @Campo_BD holds @Texto_Busca
+-- (the order screens name them @NomeCampo and @Busca)
+SET @Campo_BD = ISNULL(@Campo_BD, @NomeCampo)
+SET @Texto_Busca = ISNULL(@Texto_Busca, @Busca)
 SELECT * FROM [Clientes] WHERE (@Loja IS NULL OR [Loja] = @Loja)
 AND (@Campo_BD IS NULL
 OR (@Campo_BD = 'Código Cliente' AND [Código Cliente] = @Texto_Busca)
@@ -13527,6 +13532,12 @@ SELECT @ID_PEDIDO, @ID_LOJA, @ID_LOJA, @ID_LOJA, @ID_CLIENTE, @ID_CLIENTE, c.[No
   @ENT_COMPLEMENTO, @ENT_CIDADE, @ENT_UF, @OBSERVACAO, @DT_RETORNO_PREVISTO, @OPERADOR, CASE WHEN ISNULL(@FLG_RETIRADA, 0) <> 0 THEN 1 ELSE 0 END, @GuidVenda,
   0, 0, 0, 0, 0, 0, 0, GETDATE(), GETDATE(), GETDATE()
 FROM (SELECT 1 AS [um]) u LEFT JOIN [Clientes] c ON c.[Código Cliente] = @ID_CLIENTE AND c.[Loja] = @ID_LOJA
+-- the order is issued as a DAV (DAV_EMITIDOS) in the customer's name, as a quote is
+DECLARE @NumeroDAV int
+SELECT @NumeroDAV = ISNULL(MAX([id_dav]), 0) + 1 FROM [DAV_EMITIDOS]
+INSERT INTO [DAV_EMITIDOS] ([id_dav], [ID_REFERENCIA], [NM_ADQUIRENTE])
+SELECT @NumeroDAV, @ID_PEDIDO, MAX([Nome Cliente]) FROM [Clientes] WHERE [Código Cliente] = @ID_CLIENTE AND [Loja] = @ID_LOJA
+UPDATE [pedido] SET [ID_DAV] = @NumeroDAV WHERE [ID_PEDIDO] = @ID_PEDIDO AND [ID_LOJA] = @ID_LOJA
 SELECT @ID_PEDIDO AS [ID_PEDIDO]
 GO
 CREATE PROCEDURE [PEDIDO_ITEM_ESTOQUE]

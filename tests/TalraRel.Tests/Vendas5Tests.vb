@@ -1,0 +1,149 @@
+Imports System.Data
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' Sales (J-054-48, J-054-76): the touch counter sale and the happy-hour bonus items of a table,
+''' on products of store 1 the tests seed, behind the licence check of a till with NFC-e.
+''' </summary>
+Public Class Vendas5Tests
+    Implements IDisposable
+
+    Private Const Produto1 As Integer = 992851
+    Private Const Produto2 As Integer = 992852
+    Private Const Caixa As String = "57"
+    Private Const Mesa As Integer = 957
+    Private Const ContadorPai As Integer = 9570001
+
+    Public Sub New()
+        Tela.Retaguarda()
+        ComCLS.FrmVenda = ""
+        Limpa()
+        For Each p In {Produto1, Produto2}
+            Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos], [Subgrupo], [Não exibir no cardápio], [ExibirComoAdicional]) " &
+                              "VALUES (" & p & ", 'TESTE VENDAS5 " & p & "', " & If(p = Produto1, "8", "3.5") & ", 1, 0, 'F', 0, 0, 100, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0, 'TESTE SUB57', 0, 0)")
+        Next
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR [MESA] = " & Mesa & "; " &
+                          "DELETE FROM [itenshappyhour] WHERE [MESA] = " & Mesa & "; DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa & "; " &
+                          "DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
+                          "DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = " & Caixa & "; " &
+                          "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR [Nome Produto] = 'TESTE VENDAS5 SERVICO'")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Config.Licenca_NFCe = False
+        Config.CaixaNumero = "1"
+        Config.DefineModoSistema({"MisterChefNet.exe", "RETAGUARDA"})
+        ComCLS.FrmVenda = Nothing
+        ComCLS.UsandoECF = False
+        ComCLS.UsandoTouch = False
+        Tela.Fim()
+    End Sub
+
+    ' the till as a passed licence check with NFC-e starts it (mInicio "PDV"), on register 57
+    ' opened today, with the operator's session on this terminal
+    Private Shared Sub Pdv()
+        Config.Licenca_NFCe = True
+        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Licenca_Office = True
+        Licenca_TerminalServer = "0"
+        Config.ConfigUsuarioCodigo = "1"
+        Config.ConfigUsuarioNome = "ADMINISTRADOR"
+        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
+        Config.CaixaNumero = Caixa
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 50, 'ADMINISTRADOR', 1, " & Caixa & ", '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+    End Sub
+
+    ' J-054-48: the selector's "Balcão Touch" opens the touch screen; two product buttons pressed
+    ' put both products on the counter sale of this terminal
+    <Fact>
+    Public Sub BalcaoTouchVendeProdutos()
+        Pdv()
+        ComCLS.FrmVenda = "Balcão Touch"
+        ComCLS.UsandoTouch = True
+        Dim itens As Integer = -1
+        Dim mensagens = Tela.Abre(Of Frm_Balcao_Touch)(Sub() FuncoesDados.FrmVendaScreen(Nothing),
+            Sub(t)
+                Try
+                    For Each p In {Produto1, Produto2}
+                        Dim botao = CType(Membro(t, "btnProduto1"), Control)
+                        botao.Tag = CStr(p)
+                        t.GetType().GetMethod("btnProduto1_Click", Flags).Invoke(t, {botao, EventArgs.Empty})
+                        Application.DoEvents()
+                    Next
+                    itens = CType(Membro(t, "lstProduto"), ListView).Items.Count
+                Finally
+                    t.GetType().GetField("AllowClose2", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Assert.True(itens = 2, itens & ": " & String.Join(" / ", mensagens))
+        Dim linhas = Ambiente.Consulta("SELECT [Código Produto] FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") AND [MESA] = " & -CInt(Config.TerminalNumero) & " ORDER BY [Código Produto]")
+        Assert.Equal({CDbl(Produto1), CDbl(Produto2)}, linhas.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(0))))
+    End Sub
+
+    ' J-054-76: a table whose item earned two happy-hour bonus items (ItensHappyHour): entering
+    ' the table shows them (FRM_SelecionarHappyHour), and OK delivers both on the table, which
+    ' leaves none to deliver
+    <Fact>
+    Public Sub HappyHourEntregueNaMesa()
+        ' the service product (999) of the table screen, where the store lacks it
+        Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 999 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (999, 'TESTE VENDAS5 SERVICO', 10, 1, 'F', 'UN')")
+        Ambiente.Consulta("INSERT INTO [itenshappyhour] ([ContadorUnico], [MESA], [CodProdutoHappyHour], [QTDDISPONIVEL], [QtdOriginal], [codloja], [CodProdutoPai]) VALUES (" & ContadorPai & ", " & Mesa & ", " & Produto2 & ", 2, 2, 1, " & Produto1 & ")")
+        ComCLS.FrmVenda = "Mesa"
+        Licenca_TerminalServer = "0"
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Dim listados As New List(Of String)
+        ' the bonus window, answered with OK as the operator does
+        Dim bonus As New Timer With {.Interval = 200}
+        AddHandler bonus.Tick, Sub()
+                                   Dim f = Application.OpenForms.OfType(Of FRM_SelecionarHappyHour)().FirstOrDefault()
+                                   If f Is Nothing OrElse Not f.Visible OrElse Not CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(f)) Then Return
+                                   bonus.Stop()
+                                   Dim grade = CType(Membro(f, "gvItens"), DevExpress.XtraGrid.Views.Grid.GridView)
+                                   For i = 0 To grade.DataRowCount - 1
+                                       listados.Add(CType(grade.GetRow(i), ItensHappyHour).NomeProduto)
+                                   Next
+                                   CType(Membro(f, "btnOK"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                               End Sub
+        bonus.Start()
+        Dim mensagens As List(Of String)
+        Try
+            mensagens = Tela.Abre(Of FRM_Vendas_Cartao_Consumo)(Sub() FuncoesDados.FrmVendaCartao(Nothing, False),
+                Sub(t)
+                    Try
+                        ' the screen is shown while its load still runs: wait for the table prompt
+                        Dim ate = Date.Now.AddSeconds(20)
+                        While CType(Membro(t, "lblOperacoes"), Control).Text <> "Mesa" AndAlso Date.Now < ate
+                            Application.DoEvents()
+                            Threading.Thread.Sleep(50)
+                        End While
+                        CType(Membro(t, "txtInputDado"), Control).Text = CStr(Mesa)
+                        t.AnalisaEnter(False)
+                        Application.DoEvents()
+                        ' an empty Enter ends the order
+                        t.AnalisaEnter(False)
+                        Application.DoEvents()
+                    Finally
+                        t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                    End Try
+                End Sub)
+        Finally
+            bonus.Dispose()
+        End Try
+        Assert.True(listados.SequenceEqual({"TESTE VENDAS5 " & Produto2}), String.Join(", ", listados) & ": " & String.Join(" / ", mensagens))
+        Dim itens = Ambiente.Consulta("SELECT [Código Produto], [Quantidade] FROM [Movimentação] WHERE [MESA] = " & Mesa & " AND [Código Produto] = " & Produto2)
+        Assert.True(itens.Rows.Count = 1, String.Join(" / ", mensagens))
+        Assert.Equal(2D, CDec(itens.Rows(0)("Quantidade")))
+        Assert.Equal(0D, CDec(Ambiente.Consulta("SELECT [QTDDISPONIVEL] FROM [itenshappyhour] WHERE [MESA] = " & Mesa).Rows(0)(0)))
+    End Sub
+
+End Class
