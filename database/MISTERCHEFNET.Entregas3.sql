@@ -274,7 +274,8 @@ CREATE PROCEDURE [Pagamento_Seleciona_Produtos]
 @Loja int = NULL,
 @Balcao bit = 0
 AS
--- the items of an account being paid (with @Balcao 1 only those of the counter's coupons), with
+-- the items of an account being paid (a counter sale's, @Balcao 1, stand under its number as a
+-- table's do: a plain counter sale has no counter coupon number), with
 -- the product's tax data of the store, for the receipt and the spreading of discounts and
 -- surcharges; the columns the spreading fills start at 0
 SELECT M.[Código Produto], M.[Nome Produto], M.[Operador], M.[Quantidade], ISNULL(M.[Unidade], E.[Unidade]) AS [Unidade],
@@ -295,8 +296,9 @@ ISNULL(M.[Valor Desconto], 0) AS [Desconto], CAST(0 AS decimal(18,4)) AS [Acresc
 M.[Preço] AS [ValorUnitario], M.[Quantidade] * M.[Preço] AS [ValorLiquido],
 CAST(0 AS decimal(18,4)) AS [BaseCalculoICMS], CAST(0 AS decimal(18,4)) AS [ValorICMS], CAST(0 AS decimal(18,4)) AS [BaseCalculoPIS],
 CAST(0 AS decimal(18,4)) AS [ValorPIS], CAST(0 AS decimal(18,4)) AS [BaseCalculoCOFINS], CAST(0 AS decimal(18,4)) AS [ValorCOFINS],
+M.[Mesa Original], M.[Data Movimento ECF], M.[GuidNfe], M.[OfertaFidelidadeWeb], M.[CodigoAgenteTuristico], E.[ProdutoHappyHour],
 ROW_NUMBER() OVER (ORDER BY M.[Contador Unico]) AS [numeroItem]
 FROM [Movimentação] M LEFT JOIN [Estoque] E ON E.[Código Produto] = M.[Código Produto] AND E.[Loja] = @Loja
-WHERE M.[MESA] = @Mesa AND ISNULL(M.[ItemCancelado], 0) = 0 AND (ISNULL(@Balcao, 0) = 0 OR M.[Nº Cupom Balcão] IS NOT NULL)
+WHERE M.[MESA] = @Mesa AND ISNULL(M.[ItemCancelado], 0) = 0
 ORDER BY M.[Contador Unico]
 GO

@@ -3162,6 +3162,7 @@ CREATE TABLE [Estoque] (
 [Imprimir Ticket 1 a 1] varchar(100) NULL,
 [Medidor Fluxo Digitot] varchar(100) NULL,
 [NaturezaOperacaoISSQN] varchar(100) NULL,
+[IndicadorNaturezaOperacaoISSQN] int NULL,
 [Texto Botao Pocket] varchar(255) NULL,
 [Texto Fiscal] varchar(255) NULL,
 [UtilizaCodigoBarras] bit NULL DEFAULT 0,
@@ -4086,7 +4087,7 @@ CREATE TABLE [Lojas] (
 [Central] bit NULL DEFAULT 0,
 [Ultimo Envio] datetime NULL,
 [Ultima Atualização] varchar(100) NULL,
-[CRT] varchar(100) NULL,
+[CRT] int NULL,
 [TipoTaxa] int NULL,
 [Periodo] varchar(100) NULL,
 [DataVencimento] datetime NULL,
@@ -4679,6 +4680,8 @@ CREATE TABLE [Movimentação Cofre] (
 )
 GO
 CREATE TABLE [NFCeNaoProcessada] (
+[Serie] varchar(10) NULL,
+[Numero] int NULL,
 [ChaveAcesso] varchar(255) NULL
 )
 GO
@@ -4921,18 +4924,7 @@ CREATE TABLE [OlhoNoImpostoNova] (
 [Estadual] varchar(100) NULL,
 [Municipal] varchar(100) NULL,
 [Chave] varchar(255) NULL,
-[Fonte] varchar(100) NULL,
-[VALOR DESCONTO] decimal(18,4) NULL,
-[ID_FRACAO] int NULL,
-[CodServicoAbrasf] decimal(18,4) NULL,
-[IndicadorExigibilidadeISS] varchar(100) NULL,
-[IndicadorIncentivoFiscal] varchar(100) NULL,
-[Movimentação] varchar(100) NULL,
-[O] varchar(100) NULL,
-[Estoque] decimal(18,4) NULL,
-[E] varchar(100) NULL,
-[Preço Original] decimal(18,4) NULL,
-[Pedidos Cancelados ECF] varchar(100) NULL
+[Fonte] varchar(100) NULL
 )
 GO
 CREATE TABLE [Operacao Central de Entrega] (

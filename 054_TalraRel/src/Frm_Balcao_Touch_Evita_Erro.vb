@@ -15,12 +15,12 @@ Public Class Frm_Balcao_Touch_Evita_Erro
         End Try
 
         Try
-            Me.Dispose()
+            Me.Close()
 
         Catch ex As Exception
 
         Finally
-            Me.Close()
+            Me.Dispose()
         End Try
 
 

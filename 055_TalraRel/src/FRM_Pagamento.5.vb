@@ -34,6 +34,7 @@ Partial Public Class FRM_Pagamento
             Dim FrmBalcao As Boolean
             Dim passouF3 As Boolean
             Dim FalhouGravacao As Boolean = False
+            Dim GuidNFCe As String = Nothing
             passouF3 = False
             FrmBalcao = False
             erroencerra = False
@@ -493,6 +494,32 @@ Finallysucess:
                         FinallyPagamento = False
                         Exit Function
                     End If
+                ElseIf Config.MODO_SISTEMA = ModoSistema.NFCe Or Config.MODO_SISTEMA = ModoSistema.Hibrido And Config.Licenca_NFCe Then
+                    ' NFC-e: the note goes out through FiscalManager (m_NFCe), as the delivery
+                    ' screen's EmitirNFCe sends it; its number is the sale's COO.
+                    Dim EmissaoNFCe As New EmissaoNFCe
+                    EmissaoNFCe.GuidNFCe = Guid.NewGuid.ToString
+                    EmissaoNFCe.ValorDinheiro = txtDinheiro.Text
+                    EmissaoNFCe.ValorCheque = txtCheque.Text
+                    EmissaoNFCe.ValorCartoes = CartoesCredito
+                    EmissaoNFCe.ValorTicket = txtTicket.Text
+                    EmissaoNFCe.ValorContraVale = txtContraVale.Text
+                    EmissaoNFCe.ValorAssinada = txtAssinada.Text
+                    EmissaoNFCe.ValorCortesia = txtCortesia.Text
+                    EmissaoNFCe.DescontoSubtotal = txtDesconto.Text
+                    EmissaoNFCe.Servico = txtServico.Text
+                    EmissaoNFCe.GuidVendaGravar = guidVendaGravarTexto
+                    EmissaoNFCe.Itens = ComCLS.RetornaDataSet(ComCLS.ConexaoDados, QueryProdutoNFD(arzNumero, True, False), False, False)
+                    EmissaoNFCe.Diferenca = txtTrocoDiferenca.Text
+                    Dim retEmissaoNFCe = m_NFCe.EmitirNFCe(EmissaoNFCe, True)
+                    If retEmissaoNFCe.DadosSefaz.Sucesso = False Then
+                        MessageBox.Show(retEmissaoNFCe.DadosSefaz.MensagemErro, ComCLS.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        FinallyPagamento = False
+                        Exit Function
+                    End If
+                    GuidNFCe = EmissaoNFCe.GuidNFCe
+                    arzCOOUsado = retEmissaoNFCe.NumeroNota.ToString
+                    GoTo Finallycompachados
                 ElseIf ComCLS.UsandoECF = True Then
                     Dim ValorASubtrair As Decimal = 0
                     Dim Negativo As Boolean = False
@@ -1138,7 +1165,7 @@ FinallyDeuCertoIra:
 DefinePagamento:
                 ' The credit path joins here. The ECF flags decide how PagamentoDefine records the
                 ' tenders.
-                If PagamentoDefine(EncerrouECFOK, ImprimeuCupom, guidVendaGravarTexto, ModoBackGround) = True Then
+                If PagamentoDefine(EncerrouECFOK, ImprimeuCupom, guidVendaGravarTexto, ModoBackGround, GuidNFCe, vendaNfCe:=GuidNFCe IsNot Nothing) = True Then
                     FrmOkCaixa = True
                 Else
                     FalhouGravacao = True
@@ -1218,7 +1245,7 @@ DefinePagamento:
 
                     ' From here each recording step sets its FrmOk flag. A failure sets
                     ' FalhouGravacao for the Finally block.
-                    If ComCLS.ProdutoInsertVendido(ComCLS.ConexaoDadosLocal, arzNumero, ComCLS.CupomPgto, ComCLS.FrmVenda, ComCLS.ConfigUsuarioNome, ComCLS.ConfigLoja, ComCLS.ConfigDataCaixa, ComCLS.CaixaNumero, txtCortesia.Text, txtDinheiro.Text, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, arzCOOUsado, ValorComplementoConsumo, ComCLS.ConfigPeriodo, ClienteEcfNfe.CPF, ECFSerial, ECFNum, NumeroNFD, clFldCodigo, Dividido, Count, ComCLS.NumeroBNF, ComCLS.SerieBNF, ComCLS.SubserieBNF, ComCLS.Config_Data_Movimento_ECF, False) = True Then
+                    If ComCLS.ProdutoInsertVendido(ComCLS.ConexaoDadosLocal, arzNumero, ComCLS.CupomPgto, ComCLS.FrmVenda, ComCLS.ConfigUsuarioNome, ComCLS.ConfigLoja, ComCLS.ConfigDataCaixa, ComCLS.CaixaNumero, txtCortesia.Text, txtDinheiro.Text, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, arzCOOUsado, ValorComplementoConsumo, ComCLS.ConfigPeriodo, ClienteEcfNfe.CPF, ECFSerial, ECFNum, NumeroNFD, clFldCodigo, Dividido, Count, ComCLS.NumeroBNF, ComCLS.SerieBNF, ComCLS.SubserieBNF, ComCLS.Config_Data_Movimento_ECF, False, GuidNFCe, valorDesconto:=C_decCampo(txtDesconto.Text), valorSubTotal:=C_decCampo(txtSubtotal.Text), valorAcrescimoServico:=C_decCampo(txtServico.Text), VendaNFCe:=GuidNFCe IsNot Nothing) = True Then
                         FrmOkProduto = True
                     Else
                         FalhouGravacao = True

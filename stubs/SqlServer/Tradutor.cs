@@ -18,7 +18,7 @@ class Tradutor : TSqlFragmentVisitor
     readonly HashSet<TSqlFragment> vistos = new();
     public readonly Dictionary<string, string> Apelidos = new(StringComparer.OrdinalIgnoreCase);
     public Dictionary<string, string> Parametros = new(StringComparer.OrdinalIgnoreCase);
-    /// <summary>Result columns whose T-SQL type MariaDB cannot give (CAST(x AS bit)), by name.</summary>
+    /// <summary>Result columns whose T-SQL type MariaDB cannot give (CAST(x AS bit), CAST(x AS uniqueidentifier)), by name.</summary>
     public readonly Dictionary<string, Type> Forcados = new(StringComparer.OrdinalIgnoreCase);
 
     /// <summary>Result columns that are ISNULL(bit column, ...): bit in SQL Server, a number in MariaDB; known once the query's tables are.</summary>
@@ -28,6 +28,7 @@ class Tradutor : TSqlFragmentVisitor
     {
         var tipo = e switch { CastCall c => c.DataType, ConvertCall c => c.DataType, _ => null };
         if (tipo != null && Tipos.Nome(tipo) == "bit") Forcados[coluna] = typeof(bool);
+        if (tipo != null && Tipos.Nome(tipo) == "uniqueidentifier") Forcados[coluna] = typeof(Guid); // CHAR(36) in MariaDB
         if (e is FunctionCall f && f.FunctionName.Value.Equals("ISNULL", StringComparison.OrdinalIgnoreCase) && f.Parameters.Count == 2 && f.Parameters[0] is ColumnReferenceExpression c0)
             ForcadosBit[coluna] = () => TipoMariaColuna(c0) is "tinyint(1)" or "bit(1)";
     }

@@ -391,7 +391,7 @@ Partial Public Class ClasseFuncoesGerais
         dtTotais.Columns.Add(New DataColumn("ValorRateioAcrescimo", GetType(Decimal)))
 
         For Each aliquota In dtAliquotas.Rows
-            linhasAliquota = dtPrincipal.Select("ImpostoReduzido = " & crtNumero(CStr(aliquota("ImpostoReduzido") & " AND Tributo = " & crtTexto(CStr(aliquota("Tributo"))))))
+            linhasAliquota = dtPrincipal.Select("ImpostoReduzido = " & crtNumero(CStr(aliquota("ImpostoReduzido"))) & " AND Tributo = " & crtTexto(CStr(aliquota("Tributo"))))
             total = 0
 
             For Each linhaItem In linhasAliquota

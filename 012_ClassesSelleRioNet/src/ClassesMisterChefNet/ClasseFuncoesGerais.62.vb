@@ -101,7 +101,7 @@ Partial Public Class ClasseFuncoesGerais
             ' If no item matches and the group amount is positive, relDtPrincipal(0) below raises
             ' an exception.
             Dim relDtPrincipal() As DataRow = dtPrincipal.Select("ImpostoReduzido = " _
-                                    & crtNumero(relDtTotaisPorImposto("Imposto") & " AND Tributo = " & crtTexto(relDtTotaisPorImposto("Tributo"))))
+                                    & crtNumero(relDtTotaisPorImposto("Imposto")) & " AND Tributo = " & crtTexto(relDtTotaisPorImposto("Tributo")))
 
             ' The incoming leftover is discarded. From here on this variable holds the sum of the
             ' rounded item shares for the current group.

@@ -87,6 +87,7 @@ Public Class NotaFiscalNFCe
                 m_FMCommunicator.DiretorioTemporario = DIRETORIO_TEMPORARIO_DEFAULT
                 m_FMCommunicator.DiretorioNFCeBackup = DIRETORIO_NFCE_BACKUP_DEFAULT
                 m_FMCommunicator.DiretorioNFCeBackupRET = DIRETORIO_NFCE_BACKUP_RET_DEFAULT
+                m_FMCommunicator.NomeCertificado = ObterCertificadoLoja()
             End If
 
             ConfigurarCommunicator(m_FMCommunicator)
