@@ -250,6 +250,8 @@ Public Class FidelidadeTests
         ' with the operator's session on this terminal and the store's loyalty control on
         controleFidelidade = Ambiente.Consulta("SELECT [Controle de Fidelidade] FROM [Configurações Controles]").Rows(0)(0)
         Ambiente.Consulta("UPDATE [Configurações Controles] SET [Controle de Fidelidade] = 1")
+        ' customers searched by code as the sales settings' default
+        Ambiente.Consulta("UPDATE [Configurações Vendas] SET [Busca Padrão Pendura] = '0'")
         Config.Licenca_NFCe = True
         Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
         Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
