@@ -40,6 +40,8 @@ Public Class FidelidadeTests
         Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 999 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (999, 'TESTE SERVICO', 10, 1, 'F', 'UN')")
         ' the register in use on this computer, whose own database the screens read
         Ambiente.Consulta("INSERT INTO [Caixas em Uso] ([Nome Caixa], [Numero Caixa], [Loja], [Data Caixa], [Em Processo]) VALUES ('localhost', " & Caixa & ", 1, GETDATE(), 0)")
+        ' opened today, as the sale screens ask
+        Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -10, GETDATE()), 50, 'ADMINISTRADOR', '1', " & Caixa & ")")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -59,8 +59,9 @@ Public Class FiscalTests
             Ambiente.Consulta("UPDATE [Lojas] SET [CNPJ] = " & Valor(lojaAntes(0)) & ", [IBGE Estado] = " & Valor(lojaAntes(1)) & " WHERE [Código Loja] = 1")
         End Try
         Assert.True(mensagens.Contains("Notas inutilizadas com sucesso."), String.Join(" / ", mensagens))
-        Dim ret = File.ReadAllText(Directory.GetFiles(retornos).Single())
-        Assert.Contains("102", ret)
+        ' the voiding's answer among the returns FiscalManager kept (a note left pending by an
+        ' earlier sale may have its own beside it)
+        Assert.Contains(Directory.GetFiles(retornos), Function(f) File.ReadAllText(f).Contains("102"))
         Assert.Equal(9, CInt(Ambiente.Consulta("SELECT [NumeroNotaAtual_NFCe] FROM [NFe]").Rows(0)(0)))
     End Sub
 
