@@ -8871,7 +8871,7 @@ CREATE PROCEDURE [Configuracoes_FidelidadeWeb_Update]
 @FatorConversaoPontoCompra varchar(255) = NULL,
 @TempoChecagemEnvioPontoPendencia decimal(18,4) = NULL
 AS
-UPDATE [ConfiguracoesFidelidadeWEB] SET [FidelidadeWeb] = @FidelidadeWeb, [ImprimirSaldo] = @ImprimirSaldo, [AbrirTelaFidelidadeWebAutomaticamente] = @AbrirTelaFidelidadeWebAutomaticamente, [DiasParaConsultarPontos] = CAST(NULLIF(REPLACE(@DiasParaConsultarPontos, ',', '.'), '') AS decimal(18,4)), [PontoDobroSemanaAniversario] = @PontoDobroSemanaAniversario, [SaldoPontoRecebimento] = @SaldoPontoRecebimento, [EnderecoServico] = @EnderecoServico, [ExpiracaoPonto] = @ExpiracaoPonto, [FatorConversaoPontoCompra] = @FatorConversaoPontoCompra, [TempoChecagemEnvioPontoPendencia] = @TempoChecagemEnvioPontoPendencia
+UPDATE [ConfiguracoesFidelidadeWEB] SET [FidelidadeWeb] = @FidelidadeWeb, [ImprimirSaldo] = @ImprimirSaldo, [AbrirTelaFidelidadeWebAutomaticamente] = @AbrirTelaFidelidadeWebAutomaticamente, [DiasParaConsultarPontos] = CAST(NULLIF(REPLACE(@DiasParaConsultarPontos, ',', '.'), '') AS decimal(18,4)), [PontoDobroSemanaAniversario] = @PontoDobroSemanaAniversario, [SaldoPontoRecebimento] = @SaldoPontoRecebimento, [EnderecoServico] = @EnderecoServico, [ExpiracaoPonto] = CAST(NULLIF(REPLACE(@ExpiracaoPonto, ',', '.'), '') AS decimal(18,4)), [FatorConversaoPontoCompra] = CAST(NULLIF(REPLACE(@FatorConversaoPontoCompra, ',', '.'), '') AS decimal(18,4)), [TempoChecagemEnvioPontoPendencia] = @TempoChecagemEnvioPontoPendencia
 GO
 CREATE PROCEDURE [Configuracoes_Financeiro_Seleciona]
 AS

@@ -63,6 +63,8 @@ Public Module Tela
                                     If Date.Now > limite Then
                                         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
                                             mensagens.Add("aberta após 60 s: " & f.GetType().Name & " " & f.Text)
+                                            ' the sale screens refuse to close unless allowed
+                                            f.GetType().GetField("AllowClose", Flags)?.SetValue(f, True)
                                             f.Close()
                                         Next
                                     End If
