@@ -27,6 +27,8 @@ Public Class InicioTests
     ' J-054-2: a licence record that is not this machine's is refused before any flag is set
     <Fact>
     Public Sub LicencaDeOutraMaquinaRecusada()
+        ' before any licence check has passed
+        Licenca_Office = False
         Dim aceita As Boolean = True
         Dim mensagens = Ambiente.FechandoMensagens(Sub() aceita = leSeguranca(New String(" "c, 2000), Nothing))
         Assert.False(aceita)
