@@ -103,6 +103,8 @@ namespace NFe.Tests
             object assinarAntes = Linha("SELECT [AssinarXMLNFe] FROM [NFe]")[0];
             Ambiente.Consulta("UPDATE [NFe] SET [AssinarXMLNFe] = 1; UPDATE [Lojas] SET [NOMECERTIFICADO] = '" + certificado.SubjectName.Name + "' WHERE [Código Loja] = 1");
             NFe.Util.SessionMisterChef.CodigoLojaSelecionada = 1;
+            // the store's emitter as it stands now (another test may have loaded it before the store was filled)
+            NFe.Util.SessionMisterChef.CarregarEmitentePadrao();
             NFe.Util.SessionMisterChef.CarregarConfiguracaoEmissaoNFe();
             // what the host's start leaves: the open register's period and number, the operator
             ClassesMisterChefNet.Configuracoes.Config.ConfigPeriodo = "1";
