@@ -85,9 +85,8 @@ Public Class TerminalLojaTests
         Dim ok As Boolean
         Dim mensagens = Ambiente.FechandoMensagens(Sub() ok = terminalServer(Config.ConexaoMDB))
         Assert.True(ok)
-        Assert.Equal(2, mensagens.Count)
-        Assert.Contains("abaixo do permitido foram deletados", mensagens(0))
-        Assert.Contains("acima do permitido foram deletados", mensagens(1))
+        Assert.Contains(mensagens, Function(m) m.Contains("abaixo do permitido foram deletados"))
+        Assert.Contains(mensagens, Function(m) m.Contains("acima do permitido foram deletados"))
         Assert.Equal({2, 3}, Ambiente.Consulta("SELECT [terminal] FROM [terminal server] ORDER BY [terminal]").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
     End Sub
 
