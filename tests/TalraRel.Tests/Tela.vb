@@ -103,7 +103,7 @@ Public Module Tela
             If aberta IsNot Nothing Then aberta.Dispose()
         End Try
         If falha IsNot Nothing Then Throw New Exception(falha.Message & " (mensagens: " & String.Join(" / ", mensagens) & ")", falha)
-        Assert.True(conduzida, GetType(T).Name & " did not open")
+        Assert.True(conduzida, GetType(T).Name & " did not open: " & String.Join(" / ", mensagens))
         Assert.False(mensagens.Any(Function(m) m.StartsWith("aberta após 60 s")), String.Join(" / ", mensagens))
         Return mensagens
     End Function
