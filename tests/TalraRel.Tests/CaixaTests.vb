@@ -253,10 +253,4 @@ Public Class CaixaTests
     Private Shared Function Membro(ByVal o As Object, ByVal nome As String) As Object
         Return o.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
     End Function
-
-    Private Shared Function Valor(ByVal v As Object) As String
-        If IsDBNull(v) Then Return "NULL"
-        If TypeOf v Is Boolean Then Return If(CBool(v), "1", "0")
-        Return "'" & CStr(v) & "'"
-    End Function
 End Class

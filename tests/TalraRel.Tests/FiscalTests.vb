@@ -27,12 +27,6 @@ Public Class FiscalTests
         Tela.Fim()
     End Sub
 
-    Private Shared Function Valor(ByVal v As Object) As String
-        If IsDBNull(v) Then Return "NULL"
-        If TypeOf v Is Boolean Then Return If(CBool(v), "1", "0")
-        Return "'" & CStr(v) & "'"
-    End Function
-
     ' J-054-100: numbers 7 to 9 of NFC-e series 1 voided from the voiding screen (the touch
     ' counter's Caixa menu opener): FiscalManager (the stand-in on its default address and
     ' folder) answers SEFAZ's 102, the screen says so and the current number is moved past them

@@ -49,10 +49,6 @@ Public Class NFCeBalcaoTests
         ComCLS.FrmVenda = Nothing
     End Sub
 
-    Private Shared Function Valor(ByVal v As Object) As String
-        Return If(IsDBNull(v), "NULL", "'" & CStr(v).Replace("'", "''") & "'")
-    End Function
-
     Private Shared Sub Limpa()
         Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & "); " &
                           "DELETE FROM [Produto] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & "); " &

@@ -108,6 +108,13 @@ Public Module Tela
         Return mensagens
     End Function
 
+    ''' <summary>A value read from the database as SQL text, to put it back as it was.</summary>
+    Public Function Valor(ByVal v As Object) As String
+        If IsDBNull(v) Then Return "NULL"
+        If TypeOf v Is Boolean Then Return If(CBool(v), "1", "0")
+        Return "'" & CStr(v).Replace("'", "''") & "'"
+    End Function
+
     ''' <summary>A designer field (Friend WithEvents property) or private field of the form.</summary>
     Public Function Membro(ByVal o As Object, ByVal nome As String) As Object
         Dim p = o.GetType().GetProperty(nome, Flags)
