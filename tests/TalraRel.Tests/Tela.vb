@@ -46,8 +46,10 @@ Public Module Tela
         Dim falha As Exception = Nothing
         Dim aberta As Form = Nothing
         Dim limite = Date.Now.AddSeconds(60)
+        Dim vistas As New HashSet(Of Form)
         Dim caixas As New Timer With {.Interval = 150}
         AddHandler caixas.Tick, Sub()
+                                    vistas.UnionWith(Application.OpenForms.Cast(Of Form)())
                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
                                         ' the default button, as Enter answers it
                                         Dim botoes = CType(Membro(f, "buttons"), Button())
@@ -101,6 +103,14 @@ Public Module Tela
             ' the openers leave the modal screen undisposed; it is disposed here, on this thread,
             ' and not by Mono's finalizer thread
             If aberta IsNot Nothing Then aberta.Dispose()
+            ' the sale screens stop their clock (a System.Timers.Timer) only on their own way out;
+            ' closed here, a clock left running ticks on a pool thread against the closed screen
+            ' and overwrites the shared ComCLS.Retorno fields a later screen's opener reads
+            For Each f In vistas.Where(Function(x) Not Application.OpenForms.Cast(Of Form)().Contains(x))
+                For Each c In f.GetType().GetFields(Flags).Where(Function(x) x.FieldType Is GetType(System.Timers.Timer))
+                    CType(c.GetValue(f), System.Timers.Timer)?.Stop()
+                Next
+            Next
         End Try
         If falha IsNot Nothing Then Throw New Exception(falha.Message & " (mensagens: " & String.Join(" / ", mensagens) & ")", falha)
         Assert.True(conduzida, GetType(T).Name & " did not open: " & String.Join(" / ", mensagens))
