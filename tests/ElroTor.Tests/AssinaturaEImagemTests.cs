@@ -42,9 +42,6 @@ namespace ElroTor.Tests
             var certificado = CertificadoDoAC();
             var repositorio = new X509Store(StoreName.My, StoreLocation.CurrentUser);
             repositorio.Open(OpenFlags.ReadWrite);
-            // the helper takes the first certificate of this serial: one a killed run left goes first
-            foreach (var antigo in repositorio.Certificates.Find(X509FindType.FindBySerialNumber, certificado.SerialNumber, false))
-                repositorio.Remove(antigo);
             repositorio.Add(certificado);
             // Mono's store keeps the certificate without its key and looks for the key in the key
             // container named after the SHA-256 of the certificate's signed part (the first element
