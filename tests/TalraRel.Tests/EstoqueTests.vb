@@ -243,8 +243,9 @@ Public Class EstoqueTests
     Public Sub ReajusteDePrecoDoGrupo()
         Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Grupo], [Descrição], [Loja]) VALUES ('GRUPO', 'TESTE I31 GRUPO', 1)")
         Ambiente.Consulta("UPDATE [Estoque] SET [Grupo] = 'TESTE I31 OUTRO' WHERE [Código Produto] = " & Produto2)
-        Dim confirmadas As New List(Of String)
-        Dim sim = FinanceiroTests.RespondeSim(confirmadas, "Reajustar preço", "Tem certeza")
+        ' both confirmations answered Yes (their default button is No)
+        Tela.Respostas("Reajustar preço") = 0
+        Tela.Respostas("Tem certeza") = 0
         Dim mensagens = Tela.Abre(Of FRM_Ajuste_Preco_Produto)(
             Sub() FuncoesDados.TelaReajustePrecoProduto(False, False),
             Sub(t)
@@ -254,9 +255,9 @@ Public Class EstoqueTests
                 Escreve(t, "txtReajuste", "10")
                 Tela.Clica(t, "btnMenuReajustar")
             End Sub)
-        sim.Dispose()
-        Assert.Equal(2, confirmadas.Count)
-        Assert.Equal({"Preço reajustado com sucesso !"}, mensagens.ToArray())
+        Assert.Equal(3, mensagens.Count)
+        Assert.StartsWith("Reajustar preço", mensagens(0))
+        Assert.Equal({"Tem certeza ?", "Preço reajustado com sucesso !"}, mensagens.Skip(1).ToArray())
         Dim precos = Ambiente.Consulta("SELECT [Preço Venda] FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") AND [Loja] = 1 ORDER BY [Código Produto]")
         Assert.Equal({5.5D, 5D}, precos.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Preço Venda"))).ToArray())
     End Sub

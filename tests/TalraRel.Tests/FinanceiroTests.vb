@@ -104,23 +104,6 @@ Public Class FinanceiroTests
         Return mensagens
     End Function
 
-    ''' <summary>Answers Yes to the message boxes whose text starts with one of the texts, before
-    ''' the screen's driver answers them with their default button (No for these).</summary>
-    Friend Shared Function RespondeSim(ByVal respostas As List(Of String), ByVal ParamArray textos As String()) As Timer
-        Dim relogio As New Timer With {.Interval = 40}
-        AddHandler relogio.Tick, Sub()
-                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
-                                         Dim texto = CStr(Tela.Membro(f, "msgbox_text"))
-                                         If textos.Any(Function(t) texto.StartsWith(t)) Then
-                                             respostas.Add(texto)
-                                             CType(Tela.Membro(f, "buttons"), Button())(0).PerformClick()
-                                         End If
-                                     Next
-                                 End Sub
-        relogio.Start()
-        Return relogio
-    End Function
-
     ' J-054-119 Financeiro ▸ Calendário Contas a Pagar: a bill due today is paid from a financial
     ' account; it is marked paid and the payment is in the account's cash book
     <Fact>
