@@ -22,8 +22,7 @@ Public Class Entrega2Tests
         Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Nº Cupom Entrega], [Código Cliente], [Loja Cliente], [loja], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Data/Hora], [Data Entrega], [Encerrado], [Situação], [Taxa Entrega]) VALUES " &
                           "(-8888, 99902, 99902, 1, 1, 601, 'PIZZA MUSSARELA', 1, 25, 1, GETDATE(), GETDATE(), 1, 'ENTREGA FECHADA', 3)")
         ' the operator's session on this terminal, as the start leaves it
-        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
-        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Tela.Sessao()
         ' and the open register
         Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE SAIDA', '1', 292)")
     End Sub

@@ -64,8 +64,7 @@ Public Class EntregaTests
     Private Shared Function PedidoPeloTelefone(ByRef total As String, ByRef prompt As String) As List(Of String)
         ComCLS.FrmVenda = "Entrega"
         ' the operator's session on this terminal and the open register, as the start leaves them
-        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
-        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Tela.Sessao()
         Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE ENTREGA', '1', 29)")
         ' a store that prints the order at dispatch and issues its receipt when the driver returns
         Ambiente.Consulta("UPDATE [Configurações Entrega] SET [Imprimir Cupom na Expedição] = 1")

@@ -88,8 +88,7 @@ Public Class FidelidadeTests
         ComCLS.FrmVenda = "Mesa"
         Licenca_TerminalServer = "0"
         Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
-        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
-        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Tela.Sessao()
         Dim falha As Exception = Nothing
         Dim aberta As Boolean = False
         ' the operator's code and password on the sign-in keypad, Enter after each
@@ -97,10 +96,8 @@ Public Class FidelidadeTests
         AddHandler senhas.Tick, Sub()
                                     For Each f In Application.OpenForms.OfType(Of FRM_Senha)().Where(Function(x) x.Visible).ToList()
                                         If Not vistas.Contains(f) Then vistas.Add(f)
-                                        Dim teclado = CType(Membro(f, "ControleTeclado1"), TecladoTouch.ControleTeclado)
                                         For Each digitado In {"1", "4321"}
-                                            CType(Membro(teclado, "txtDisplay"), TextBox).Text = digitado
-                                            GetType(TecladoTouch.ControleTeclado).GetMethod("btEnter", Flags).Invoke(teclado, Nothing)
+                                            Tela.Digita(f, digitado)
                                         Next
                                     Next
                                 End Sub
@@ -254,16 +251,8 @@ Public Class FidelidadeTests
         Ambiente.Consulta("UPDATE [Configurações Controles] SET [Controle de Fidelidade] = 1")
         ' customers searched by code as the sales settings' default
         Ambiente.Consulta("UPDATE [Configurações Vendas] SET [Busca Padrão Pendura] = '0'")
-        Config.Licenca_NFCe = True
-        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
-        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
-        Licenca_Office = True
-        Licenca_TerminalServer = "0"
-        Config.CaixaNumero = CStr(Caixa)
+        Tela.Pdv(CStr(Caixa))
         Licenca_Fidelidade = True
-        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 50, 'ADMINISTRADOR', 1, " & Caixa & ", '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
-        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
-        Ambiente.Consulta("INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
         ComCLS.FrmVenda = "Balcão"
         Dim pontos As New Queue(Of String)({"50", "15"})
         Dim pagamentoAberto As Boolean = False
@@ -294,10 +283,8 @@ Public Class FidelidadeTests
                                    Next
                                    For Each f In Application.OpenForms.OfType(Of FRM_Senha)().Where(Function(x) x.Visible).ToList()
                                        If Not vistas.Contains(f) Then vistas.Add(f)
-                                       Dim teclado = CType(Membro(f, "ControleTeclado1"), TecladoTouch.ControleTeclado)
                                        For Each digitado In {"1", "4321"}
-                                           CType(Membro(teclado, "txtDisplay"), TextBox).Text = digitado
-                                           GetType(TecladoTouch.ControleTeclado).GetMethod("btEnter", Flags).Invoke(teclado, Nothing)
+                                           Tela.Digita(f, digitado)
                                        Next
                                    Next
                                    For Each f In Application.OpenForms.OfType(Of FRM_InputDados_Padrao)().Where(Function(x) x.Visible AndAlso CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(x))).ToList()

@@ -114,9 +114,7 @@ Public Class Fiscal3Tests
         AddHandler senhas.Tick, Sub()
                                     For Each f In Application.OpenForms.OfType(Of FRM_Senha)().Where(Function(x) x.Visible).ToList()
                                         If digitar.Count = 0 Then Return
-                                        Dim teclado = CType(Tela.Membro(f, "ControleTeclado1"), TecladoTouch.ControleTeclado)
-                                        CType(Tela.Membro(teclado, "txtDisplay"), TextBox).Text = digitar.Dequeue()
-                                        GetType(TecladoTouch.ControleTeclado).GetMethod("btEnter", Tela.Flags).Invoke(teclado, Nothing)
+                                        Tela.Digita(f, digitar.Dequeue())
                                     Next
                                 End Sub
         Dim feito As Boolean = True
@@ -207,16 +205,13 @@ Public Class Fiscal3Tests
         Licenca_TerminalServer = "0"
         Config.CaixaNumero = Caixa
         Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 50, 'ADMINISTRADOR', 1, " & Caixa & ", '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
-        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
-        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Tela.Sessao()
         Dim digitar As New Queue(Of String)({"1", "4321"})
         Dim senhas As New Timer With {.Interval = 200}
         AddHandler senhas.Tick, Sub()
                                     For Each f In Application.OpenForms.OfType(Of FRM_Senha)().Where(Function(x) x.Visible).ToList()
                                         If digitar.Count = 0 Then Return
-                                        Dim teclado = CType(Tela.Membro(f, "ControleTeclado1"), TecladoTouch.ControleTeclado)
-                                        CType(Tela.Membro(teclado, "txtDisplay"), TextBox).Text = digitar.Dequeue()
-                                        GetType(TecladoTouch.ControleTeclado).GetMethod("btEnter", Tela.Flags).Invoke(teclado, Nothing)
+                                        Tela.Digita(f, digitar.Dequeue())
                                     Next
                                 End Sub
         Dim pedida As String = "", titulo As String = ""

@@ -52,10 +52,8 @@ Public Class InicioTests
                                      For Each tela In Application.OpenForms.OfType(Of FRM_Senha)().ToList()
                                          relogio.Stop()
                                          ' operator code, Enter, password, Enter, as typed on the keypad
-                                         Dim teclado = CType(Membro(tela, "ControleTeclado1"), TecladoTouch.ControleTeclado)
                                          For Each digitado In {"1", "4321"}
-                                             CType(Membro(teclado, "txtDisplay"), TextBox).Text = digitado
-                                             GetType(TecladoTouch.ControleTeclado).GetMethod("btEnter", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(teclado, Nothing)
+                                             Digita(tela, digitado)
                                          Next
                                      Next
                                  End Sub

@@ -69,10 +69,8 @@ Public Class MenuTests
         Dim senhas As New Timer With {.Interval = 200}
         AddHandler senhas.Tick, Sub()
                                     For Each f In Application.OpenForms.OfType(Of FRM_Senha)().Where(Function(x) x.Visible).ToList()
-                                        Dim teclado = CType(Tela.Membro(f, "ControleTeclado1"), TecladoTouch.ControleTeclado)
                                         For Each digitado In {"1", "4321"}
-                                            CType(Tela.Membro(teclado, "txtDisplay"), TextBox).Text = digitado
-                                            GetType(TecladoTouch.ControleTeclado).GetMethod("btEnter", Tela.Flags).Invoke(teclado, Nothing)
+                                            Tela.Digita(f, digitado)
                                         Next
                                     Next
                                 End Sub

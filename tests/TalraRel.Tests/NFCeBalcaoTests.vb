@@ -57,23 +57,6 @@ Public Class NFCeBalcaoTests
                           "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")")
     End Sub
 
-    ' the till as a passed licence check with NFC-e starts it (mInicio "PDV"), on a register
-    ' opened today, with the operator's session on this terminal
-    Private Shared Sub Pdv()
-        Config.Licenca_NFCe = True
-        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
-        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
-        Licenca_Office = True
-        Licenca_TerminalServer = "0"
-        Config.ConfigUsuarioCodigo = "1"
-        Config.ConfigUsuarioNome = "ADMINISTRADOR"
-        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
-        Config.CaixaNumero = Caixa
-        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 50, 'ADMINISTRADOR', 1, " & Caixa & ", '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
-        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
-        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
-    End Sub
-
     ''' <summary>
     ''' The store's certificate (a self-signed test one, made for this test's store) with its key in
     ''' the user's store (My) as Mono keeps one; returns its name as the stores' register holds it.
@@ -168,7 +151,7 @@ Public Class NFCeBalcaoTests
     ' and the cash is in the register's receipts
     <Fact>
     Public Sub BalcaoPagoEmDinheiroComNFCeAutorizada()
-        Pdv()
+        Tela.Pdv(Caixa)
         Dim certificado = CertificadoDaLoja()
         Dim mensagens As List(Of String)
         Try
@@ -198,7 +181,7 @@ Public Class NFCeBalcaoTests
     ' counter, unpaid, and the note's number is not used up
     <Fact>
     Public Sub BalcaoComNFCeRecusadaFicaAberto()
-        Pdv()
+        Tela.Pdv(Caixa)
         Ambiente.Consulta("UPDATE [NFe] SET [AssinarXML_NFCe] = 0")
         Dim mensagens = VendeEPaga(60)
         Assert.Contains(mensagens, Function(m) m.Contains("NFCe Rejeitada. Erro 297"))

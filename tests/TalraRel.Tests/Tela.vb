@@ -30,6 +30,28 @@ Public Module Tela
         If Not IO.Directory.Exists(IO.Path.Combine(certificados, "MY")) Then symlink("My", IO.Path.Combine(certificados, "MY"))
     End Sub
 
+    ''' <summary>The till as a passed licence check with NFC-e starts it (mInicio "PDV"), on the
+    ''' register given opened today, with the operator's session on this terminal.</summary>
+    Public Sub Pdv(ByVal caixa As String)
+        Config.Licenca_NFCe = True
+        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
+        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
+        Licenca_Office = True
+        Licenca_TerminalServer = "0"
+        Config.ConfigUsuarioCodigo = "1"
+        Config.ConfigUsuarioNome = "ADMINISTRADOR"
+        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
+        Config.CaixaNumero = caixa
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 50, 'ADMINISTRADOR', 1, " & caixa & ", '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        Sessao()
+    End Sub
+
+    ''' <summary>The operator's session on this terminal, as the sign-in leaves it.</summary>
+    Public Sub Sessao()
+        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
+        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+    End Sub
+
     Private Declare Function symlink Lib "libc" (ByVal alvo As String, ByVal link As String) As Integer
 
     ''' <summary>Leaves the licence flag as the other tests expect it.</summary>
@@ -131,6 +153,13 @@ Public Module Tela
         If p IsNot Nothing Then Return p.GetValue(o)
         Return o.GetType().GetField(nome, Flags).GetValue(o)
     End Function
+
+    ''' <summary>Types the text on the form's touch keypad and presses its Enter.</summary>
+    Public Sub Digita(ByVal f As Form, ByVal texto As String)
+        Dim teclado = CType(Membro(f, "ControleTeclado1"), TecladoTouch.ControleTeclado)
+        CType(Membro(teclado, "txtDisplay"), TextBox).Text = texto
+        GetType(TecladoTouch.ControleTeclado).GetMethod("btEnter", Flags).Invoke(teclado, Nothing)
+    End Sub
 
     ''' <summary>Clicks a tool bar item of the form, as the user does.</summary>
     Public Sub Clica(ByVal o As Object, ByVal nome As String)

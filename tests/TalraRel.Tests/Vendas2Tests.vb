@@ -38,29 +38,12 @@ Public Class Vendas2Tests
                           "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")")
     End Sub
 
-    ' the till as a passed licence check with NFC-e starts it (mInicio "PDV"), on register 28
-    ' opened today, with the operator's session on this terminal
-    Private Shared Sub Pdv()
-        Config.Licenca_NFCe = True
-        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
-        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
-        Licenca_Office = True
-        Licenca_TerminalServer = "0"
-        Config.ConfigUsuarioCodigo = "1"
-        Config.ConfigUsuarioNome = "ADMINISTRADOR"
-        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
-        Config.CaixaNumero = Caixa
-        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 50, 'ADMINISTRADOR', 1, " & Caixa & ", '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
-        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
-        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
-    End Sub
-
     ' J-054-47: a counter sale at the till (PDV mode with NFC-e): each product's code (its name
     ' shown as it is typed) and quantity 1; both items are on the sale's list with their prices and
     ' the total, and in [Movimentação] as the counter's items
     <Fact>
     Public Sub BalcaoVendeDoisProdutos()
-        Pdv()
+        Tela.Pdv(Caixa)
         ComCLS.FrmVenda = "Balcão"
         Dim nomes As New List(Of String)
         Dim itens As Integer
@@ -99,7 +82,7 @@ Public Class Vendas2Tests
     ' above it shows the change
     <Fact>
     Public Sub BalcaoAbrePagamentoComTroco()
-        Pdv()
+        Tela.Pdv(Caixa)
         ComCLS.FrmVenda = "Balcão"
         Dim total As String = "não abriu"
         Dim troco As String = ""
@@ -183,9 +166,7 @@ Public Class Vendas2Tests
         AddHandler teclas.Tick, Sub()
                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso (TypeOf x Is FRM_Senha OrElse TypeOf x Is FRM_Teclado_Input_Padrao)).ToList()
                                         If digitar.Count = 0 Then Return
-                                        Dim teclado = CType(Membro(f, "ControleTeclado1"), TecladoTouch.ControleTeclado)
-                                        CType(Membro(teclado, "txtDisplay"), TextBox).Text = digitar.Dequeue()
-                                        GetType(TecladoTouch.ControleTeclado).GetMethod("btEnter", Flags).Invoke(teclado, Nothing)
+                                        Tela.Digita(f, digitar.Dequeue())
                                     Next
                                 End Sub
         Dim caixas As New Timer With {.Interval = 200}

@@ -116,8 +116,7 @@ Public Class Vendas3Tests
         Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 999 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (999, 'TESTE I28B SERVICO', 10, 1, 'F', 'UN')")
         Licenca_TerminalServer = "0"
         Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
-        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
-        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Tela.Sessao()
         Try
             Return Tela.Abre(Of FRM_Vendas_Cartao_Consumo)(Sub() FuncoesDados.FrmVendaCartao(Nothing, False),
                 Sub(t)

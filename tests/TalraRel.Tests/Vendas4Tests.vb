@@ -32,26 +32,9 @@ Public Class Vendas4Tests
                           "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR ([Código Produto] = 999 AND [Nome Produto] = 'TESTE SERVICO')")
     End Sub
 
-    ' the till as a passed licence check with NFC-e starts it (mInicio "PDV"), on register 48
-    ' opened today, with the operator's session on this terminal
-    Private Shared Sub Pdv()
-        Config.Licenca_NFCe = True
-        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
-        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
-        Licenca_Office = True
-        Licenca_TerminalServer = "0"
-        Config.ConfigUsuarioCodigo = "1"
-        Config.ConfigUsuarioNome = "ADMINISTRADOR"
-        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
-        Config.CaixaNumero = Caixa
-        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 50, 'ADMINISTRADOR', 1, " & Caixa & ", '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
-        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
-        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
-    End Sub
-
     ' the counter sale (the selector's "Balcão") with both products on it, then the steps
     Private Shared Function Balcao(ByVal passos As Action(Of FRM_Vendas_Balcao)) As List(Of String)
-        Pdv()
+        Tela.Pdv(Caixa)
         ComCLS.FrmVenda = "Balcão"
         Return Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
             Sub(t)
@@ -254,7 +237,7 @@ Public Class Vendas4Tests
     ' consumer of the sale
     <Fact>
     Public Sub BalcaoIdentificaConsumidor()
-        Pdv()
+        Tela.Pdv(Caixa)
         ComCLS.FrmVenda = "Balcão"
         Dim relogio As New Timer With {.Interval = 300}
         AddHandler relogio.Tick, Sub()
@@ -288,7 +271,7 @@ Public Class Vendas4Tests
     ' is refused with its message
     <Fact>
     Public Sub ContingenciaVendeERecusaTrocoExtra()
-        Pdv()
+        Tela.Pdv(Caixa)
         ComCLS.FrmVenda = "Contingência"
         ' the manual-invoice pad the configuration numbers (its last number), whose next number the
         ' emergency sale takes, confirmed on its screen

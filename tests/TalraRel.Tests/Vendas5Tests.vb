@@ -44,28 +44,11 @@ Public Class Vendas5Tests
         Tela.Fim()
     End Sub
 
-    ' the till as a passed licence check with NFC-e starts it (mInicio "PDV"), on register 57
-    ' opened today, with the operator's session on this terminal
-    Private Shared Sub Pdv()
-        Config.Licenca_NFCe = True
-        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
-        Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
-        Licenca_Office = True
-        Licenca_TerminalServer = "0"
-        Config.ConfigUsuarioCodigo = "1"
-        Config.ConfigUsuarioNome = "ADMINISTRADOR"
-        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
-        Config.CaixaNumero = Caixa
-        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 50, 'ADMINISTRADOR', 1, " & Caixa & ", '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
-        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
-        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
-    End Sub
-
     ' J-054-48: the selector's "Balcão Touch" opens the touch screen; two product buttons pressed
     ' put both products on the counter sale of this terminal
     <Fact>
     Public Sub BalcaoTouchVendeProdutos()
-        Pdv()
+        Tela.Pdv(Caixa)
         ComCLS.FrmVenda = "Balcão Touch"
         ComCLS.UsandoTouch = True
         Dim itens As Integer = -1
@@ -99,8 +82,7 @@ Public Class Vendas5Tests
         ComCLS.FrmVenda = "Mesa"
         Licenca_TerminalServer = "0"
         Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
-        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
-        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Tela.Sessao()
         Dim listados As New List(Of String)
         ' the bonus window, answered with OK as the operator does
         Dim bonus As New Timer With {.Interval = 200}

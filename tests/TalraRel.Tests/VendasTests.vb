@@ -125,8 +125,7 @@ Public Class VendasTests
         ComCLS.FrmVenda = "Mesa"
         Licenca_TerminalServer = "0"
         Assert.True(ComCLS.ConfiguracaoMrCHEF(True, False))
-        Config.ConfigGuidUsuario = Guid.NewGuid().ToString()
-        Ambiente.Consulta("DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; INSERT INTO [Controle Acesso] ([Código Funcionário], [GUID], [Terminal], [Loja], [PED], [Data/Hora]) VALUES (1, '" & Config.ConfigGuidUsuario & "', " & Config.TerminalNumero & ", 1, 0, GETDATE())")
+        Tela.Sessao()
         Return Tela.Abre(Of FRM_Vendas_Cartao_Consumo)(Sub() FuncoesDados.FrmVendaCartao(Nothing, False),
             Sub(t)
                 Dim digita = Sub(texto As String)
