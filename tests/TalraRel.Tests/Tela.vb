@@ -125,6 +125,12 @@ Public Module Tela
             ' the openers leave the modal screen undisposed; it is disposed here, on this thread,
             ' and not by Mono's finalizer thread
             If aberta IsNot Nothing Then aberta.Dispose()
+            ' FuncoesDados keeps the sale screens (FRM_Vendas_*_MemoriaAux), which the program never
+            ' disposes: one disposed here is let go, or the next sale screen's opener makes a hidden
+            ' copy of it, its clock ticking, only to hide it
+            For Each c In GetType(FuncoesDados).GetFields(BindingFlags.Static Or BindingFlags.NonPublic).Where(Function(x) GetType(Form).IsAssignableFrom(x.FieldType))
+                If CType(c.GetValue(Nothing), Form)?.IsDisposed Then c.SetValue(Nothing, Nothing)
+            Next
             ' the sale screens stop their clock (a System.Timers.Timer) only on their own way out;
             ' closed here, a clock left running ticks on a pool thread against the closed screen
             ' and overwrites the shared ComCLS.Retorno fields a later screen's opener reads
