@@ -65,8 +65,10 @@ Public Class NFCeBalcaoTests
         Dim nome = "LOJA NFCE " & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
         Dim pasta = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(pasta)
-        Executa("openssl", "req -x509 -newkey rsa:2048 -nodes -days 2 -subj ""/CN=" & nome & """ -keyout key.pem -out cert.pem", pasta)
-        Executa("openssl", "pkcs12 -export -inkey key.pem -in cert.pem -out cert.pfx -passout pass:senha -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1", pasta)
+        Do
+            Executa("openssl", "req -x509 -newkey rsa:2048 -nodes -days 2 -subj ""/CN=" & nome & """ -keyout key.pem -out cert.pem", pasta)
+            Executa("openssl", "pkcs12 -export -inkey key.pem -in cert.pem -out cert.pfx -passout pass:senha -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1", pasta)
+        Loop Until ChaveLegivel(Path.Combine(pasta, "cert.pfx"), "senha")
         Executa("certmgr", "-add -c -p senha My cert.pfx", pasta)
         Directory.Delete(pasta, True)
         Return "CN=" & nome
@@ -78,6 +80,13 @@ Public Class NFCeBalcaoTests
         Dim hash = Text.RegularExpressions.Regex.Match(lista, "Subject Name:\s+" & nome & "\s[\s\S]*?Unique Hash:\s+(\w+)").Groups(1).Value
         If hash <> "" Then Executa("certmgr", "-del -c My " & hash, Path.GetTempPath())
     End Sub
+
+    ''' <summary>Mono's key container cannot give back a key whose private parameters start with a
+    ''' zero byte (about one key in thirty): such a key is made again.</summary>
+    Private Shared Function ChaveLegivel(ByVal pfx As String, ByVal senha As String) As Boolean
+        Dim p = CType(New Security.Cryptography.X509Certificates.X509Certificate2(pfx, senha, Security.Cryptography.X509Certificates.X509KeyStorageFlags.Exportable).PrivateKey, Security.Cryptography.RSA).ExportParameters(True)
+        Return {p.D, p.P, p.Q, p.DP, p.DQ, p.InverseQ}.All(Function(b) b(0) <> 0)
+    End Function
 
     Private Shared Function Executa(ByVal programa As String, ByVal argumentos As String, ByVal pasta As String) As String
         Using p = Process.Start(New ProcessStartInfo(programa, argumentos) With {.WorkingDirectory = pasta, .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
