@@ -424,10 +424,11 @@ namespace DevExpress.XtraEditors
         public event EventHandler EditValueChanged;
         public event ChangingEventHandler EditValueChanging;
 
+        // set from a screen's background work (Util.AsyncManager), the value goes to the editor's own thread
         public object EditValue
         {
             get => value;
-            set { if (setting) return; setting = true; try { Show(value); } finally { setting = false; } Changed(value); }
+            set { if (InvokeRequired && IsHandleCreated) { Invoke(new Action(() => EditValue = value)); return; } if (setting) return; setting = true; try { Show(value); } finally { setting = false; } Changed(value); }
         }
 
         // Shows a value in the inner control (the editor kinds say how).

@@ -42,7 +42,9 @@ namespace DevExpress.XtraGrid
         public DefaultBoolean AllowRestoreSelectionAndFocusedRow { get; set; }
         public BaseView FocusedView => main;
         public event ViewFocusEventHandler FocusedViewChanged;
-        public object DataSource { get => source; set { source = value; main?.Bind(); } }
+        // A screen's background work (Util.AsyncManager) fills its grid from that thread: the rows go to the
+        // grid's own thread, as Windows hands the change to it, and are bound there, not beside its painting
+        public object DataSource { get => source; set { if (InvokeRequired && IsHandleCreated) { Invoke(new Action(() => DataSource = value)); return; } source = value; main?.Bind(); } }
         public string DataMember { get => member; set { member = value ?? ""; main?.Bind(); } }
         public BaseView DefaultView => main;
         public BaseView MainView
