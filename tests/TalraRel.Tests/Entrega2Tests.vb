@@ -138,6 +138,9 @@ Public Class Entrega2Tests
             Dim pedido = CType(Tela.Membro(mapa, "ListaPedidos"), ListView).Items.Cast(Of ListViewItem)().Single(Function(l) l.Text = "99902")
             Assert.Equal("TESTE SAIDA", pedido.SubItems(2).Text)
         Finally
+            ' its clock stops as its own closing stops it: left ticking on a screen never shown,
+            ' it sets the time label from a pool thread, beside the painting of the screens after it
+            CType(Tela.Membro(mapa, "Timer2"), System.Timers.Timer).Stop()
             mapa.Dispose()
         End Try
     End Sub
