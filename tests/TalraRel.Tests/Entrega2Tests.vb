@@ -140,7 +140,7 @@ Public Class Entrega2Tests
         Finally
             ' its clock stops as its own closing stops it: left ticking on a screen never shown,
             ' it sets the time label from a pool thread, beside the painting of the screens after it
-            CType(Tela.Membro(mapa, "Timer2"), System.Timers.Timer).Stop()
+            Tela.ParaRelogios(mapa)
             mapa.Dispose()
         End Try
     End Sub

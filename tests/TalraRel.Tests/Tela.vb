@@ -135,9 +135,7 @@ Public Module Tela
             ' closed here, a clock left running ticks on a pool thread against the closed screen
             ' and overwrites the shared ComCLS.Retorno fields a later screen's opener reads
             For Each f In vistas.Where(Function(x) Not Application.OpenForms.Cast(Of Form)().Contains(x))
-                For Each c In f.GetType().GetFields(Flags).Where(Function(x) x.FieldType Is GetType(System.Timers.Timer))
-                    CType(c.GetValue(f), System.Timers.Timer)?.Stop()
-                Next
+                ParaRelogios(f)
             Next
         End Try
         If falha IsNot Nothing Then Throw New Exception(falha.Message & " (mensagens: " & String.Join(" / ", mensagens) & ")", falha)
@@ -145,6 +143,13 @@ Public Module Tela
         Assert.False(mensagens.Any(Function(m) m.StartsWith("aberta após 60 s")), String.Join(" / ", mensagens))
         Return mensagens
     End Function
+
+    ''' <summary>Stops a screen's clocks (its System.Timers.Timer fields), as its own way out stops them.</summary>
+    Public Sub ParaRelogios(ByVal f As Form)
+        For Each c In f.GetType().GetFields(Flags).Where(Function(x) x.FieldType Is GetType(System.Timers.Timer))
+            CType(c.GetValue(f), System.Timers.Timer)?.Stop()
+        Next
+    End Sub
 
     ''' <summary>A value read from the database as SQL text, to put it back as it was.</summary>
     Public Function Valor(ByVal v As Object) As String
