@@ -7,40 +7,6 @@ Imports Xunit
 
 Public Class NFeTests
 
-    Private Const SenhaPfx As String = "senha"
-
-    ''' <summary>
-    ''' A self-signed certificate with its private key put in the user's store (My) the way Mono
-    ''' keeps one (certmgr; X509Store.Add leaves the key out).
-    ''' </summary>
-    Private Shared Sub CertificadoNaLoja(ByVal nome As String)
-        Dim pasta As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(pasta)
-        Do
-            Executa("openssl", "req -x509 -newkey rsa:2048 -nodes -days 2 -subj ""/CN=" & nome & """ -keyout key.pem -out cert.pem", pasta)
-            Executa("openssl", "pkcs12 -export -inkey key.pem -in cert.pem -out cert.pfx -passout pass:" & SenhaPfx &
-                    " -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1", pasta)
-        Loop Until ChaveLegivel(Path.Combine(pasta, "cert.pfx"), SenhaPfx)
-        Executa("certmgr", "-add -c -p " & SenhaPfx & " My cert.pfx", pasta)
-        Directory.Delete(pasta, True)
-    End Sub
-
-    ''' <summary>Mono's key container cannot give back a key whose private parameters start with a
-    ''' zero byte (about one key in thirty): such a key is made again.</summary>
-    Private Shared Function ChaveLegivel(ByVal pfx As String, ByVal senha As String) As Boolean
-        Dim p = CType(New Security.Cryptography.X509Certificates.X509Certificate2(pfx, senha, Security.Cryptography.X509Certificates.X509KeyStorageFlags.Exportable).PrivateKey, Security.Cryptography.RSA).ExportParameters(True)
-        Return {p.D, p.P, p.Q, p.DP, p.DQ, p.InverseQ}.All(Function(b) b(0) <> 0)
-    End Function
-
-    Private Shared Function Executa(ByVal programa As String, ByVal argumentos As String, ByVal pasta As String) As String
-        Using p As Process = Process.Start(New ProcessStartInfo(programa, argumentos) With {.WorkingDirectory = pasta, .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-            Dim saida As String = p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd()
-            p.WaitForExit()
-            If p.ExitCode <> 0 Then Throw New InvalidOperationException(programa & " " & argumentos & ": " & saida)
-            Return saida
-        End Using
-    End Function
-
     Private Shared Function Itens() As DataSet
         Dim tabela As New DataTable
         For Each coluna As String In {"Código Produto", "Nome Produto", "Preço", "Imposto", "Tributo", "Quantidade", "Unidade", "Cobrar Serviço",
@@ -63,7 +29,7 @@ Public Class NFeTests
     Public Sub J012_18_NFeMontadaAssinadaESalvaParaEnvio()
         Ambiente.Prepara()
         Dim nomeCertificado As String = "CN=RESTAURANTE NFE " & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
-        CertificadoNaLoja(nomeCertificado.Substring(3))
+        CertificadoDeTeste.PoeNaLoja(nomeCertificado.Substring(3))
         Try
             Ambiente.Consulta("UPDATE [NFe] SET [ImpressaoRetratoDanfe] = 'True', [Homologacao] = 'True', [VersaoEmissor] = '1.72', [VersaoLayout] = '4.00', [NaturezaOp] = 'VENDA', [AssinarXMLNFe] = 'True', [ApresentarTextoLeiOlhoNoImposto_NFe] = 'False', [Serie] = '918'; " &
                               "DELETE FROM [IBGE UF] WHERE [Sigla UF] = 'SP'; DELETE FROM [IBGE Municipio] WHERE [Codigo IBGE] = 3550308; " &
@@ -121,10 +87,7 @@ Public Class NFeTests
                               "INSERT INTO [IBGE UF] ([Codigo IBGE], [Sigla UF], [NOME UF]) VALUES (35, 'SP', 'SÃO PAULO'); " & ' the schema's seeded state again (the registers' state combos list it)
                               "UPDATE [Lojas] SET [CNPJ] = NULL, [Endereço] = NULL, [Número] = NULL, [Bairro] = NULL, " &
                               "[CEP] = NULL, [DDD] = NULL, [Telefone] = NULL, [Inscrição Estadual] = NULL, [SERIE] = NULL, [NOMECERTIFICADO] = NULL, [Num_NFe_Atual] = NULL WHERE [Código Loja] = 1")
-            ' certmgr removes a certificate by the unique hash its list shows
-            Dim lista As String = Executa("certmgr", "-list -c My", Path.GetTempPath())
-            Dim hash As String = Text.RegularExpressions.Regex.Match(lista, "Subject Name:\s+" & nomeCertificado & "\s[\s\S]*?Unique Hash:\s+(\w+)").Groups(1).Value
-            Executa("certmgr", "-del -c My " & hash, Path.GetTempPath())
+            CertificadoDeTeste.Remove(nomeCertificado)
         End Try
     End Sub
 

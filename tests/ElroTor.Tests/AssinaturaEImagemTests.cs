@@ -19,23 +19,12 @@ namespace ElroTor.Tests
         /// </summary>
         private static X509Certificate2 CertificadoDoAC()
         {
-            // Mono's key container cannot give back a key whose private parameters start with a
-            // zero byte (about one key in thirty): such a key is made again
-            for (; ; )
-            {
-                string pasta = Path.GetDirectoryName(TestCertificate.MakePfx("Teste"));
-                Openssl("req -new -x509 -key key.pem -sha256 -days 2 -subj /CN=Teste -set_serial 0x5221b45699d68af476ad5a2c8a2f6e51 -out serie.pem", pasta);
-                Openssl("pkcs12 -export -inkey key.pem -in serie.pem -out serie.pfx -passout pass:" + TestCertificate.Password +
-                    " -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1", pasta);
-                var certificado = new X509Certificate2(Path.Combine(pasta, "serie.pfx"), TestCertificate.Password, X509KeyStorageFlags.Exportable | X509KeyStorageFlags.PersistKeySet);
-                if (ChaveLegivel(certificado)) return certificado;
-            }
-        }
-
-        private static bool ChaveLegivel(X509Certificate2 certificado)
-        {
-            var p = ((RSA)certificado.PrivateKey).ExportParameters(true);
-            return p.D[0] != 0 && p.P[0] != 0 && p.Q[0] != 0 && p.DP[0] != 0 && p.DQ[0] != 0 && p.InverseQ[0] != 0;
+            // the key of TestCertificate's .pfx, which Mono's key container gives back
+            string pasta = Path.GetDirectoryName(TestCertificate.MakePfx("Teste"));
+            Openssl("req -new -x509 -key key.pem -sha256 -days 2 -subj /CN=Teste -set_serial 0x5221b45699d68af476ad5a2c8a2f6e51 -out serie.pem", pasta);
+            Openssl("pkcs12 -export -inkey key.pem -in serie.pem -out serie.pfx -passout pass:" + TestCertificate.Password +
+                " -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1", pasta);
+            return new X509Certificate2(Path.Combine(pasta, "serie.pfx"), TestCertificate.Password, X509KeyStorageFlags.Exportable | X509KeyStorageFlags.PersistKeySet);
         }
 
         private static void Openssl(string argumentos, string pasta)

@@ -63,38 +63,8 @@ Public Class NFCeBalcaoTests
     ''' </summary>
     Private Shared Function CertificadoDaLoja() As String
         Dim nome = "LOJA NFCE " & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
-        Dim pasta = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(pasta)
-        Do
-            Executa("openssl", "req -x509 -newkey rsa:2048 -nodes -days 2 -subj ""/CN=" & nome & """ -keyout key.pem -out cert.pem", pasta)
-            Executa("openssl", "pkcs12 -export -inkey key.pem -in cert.pem -out cert.pfx -passout pass:senha -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1", pasta)
-        Loop Until ChaveLegivel(Path.Combine(pasta, "cert.pfx"), "senha")
-        Executa("certmgr", "-add -c -p senha My cert.pfx", pasta)
-        Directory.Delete(pasta, True)
+        CertificadoDeTeste.PoeNaLoja(nome)
         Return "CN=" & nome
-    End Function
-
-    Private Shared Sub RemoveCertificado(ByVal nome As String)
-        ' certmgr removes a certificate by the unique hash its list shows
-        Dim lista = Executa("certmgr", "-list -c My", Path.GetTempPath())
-        Dim hash = Text.RegularExpressions.Regex.Match(lista, "Subject Name:\s+" & nome & "\s[\s\S]*?Unique Hash:\s+(\w+)").Groups(1).Value
-        If hash <> "" Then Executa("certmgr", "-del -c My " & hash, Path.GetTempPath())
-    End Sub
-
-    ''' <summary>Mono's key container cannot give back a key whose private parameters start with a
-    ''' zero byte (about one key in thirty): such a key is made again.</summary>
-    Private Shared Function ChaveLegivel(ByVal pfx As String, ByVal senha As String) As Boolean
-        Dim p = CType(New Security.Cryptography.X509Certificates.X509Certificate2(pfx, senha, Security.Cryptography.X509Certificates.X509KeyStorageFlags.Exportable).PrivateKey, Security.Cryptography.RSA).ExportParameters(True)
-        Return {p.D, p.P, p.Q, p.DP, p.DQ, p.InverseQ}.All(Function(b) b(0) <> 0)
-    End Function
-
-    Private Shared Function Executa(ByVal programa As String, ByVal argumentos As String, ByVal pasta As String) As String
-        Using p = Process.Start(New ProcessStartInfo(programa, argumentos) With {.WorkingDirectory = pasta, .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-            Dim saida = p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd()
-            p.WaitForExit()
-            If p.ExitCode <> 0 Then Throw New InvalidOperationException(programa & " " & argumentos & ": " & saida)
-            Return saida
-        End Using
     End Function
 
     ''' <summary>
@@ -167,7 +137,7 @@ Public Class NFCeBalcaoTests
             Ambiente.Consulta("UPDATE [Lojas] SET [NOMECERTIFICADO] = '" & certificado & "' WHERE [Código Loja] = 1")
             mensagens = VendeEPaga(300)
         Finally
-            RemoveCertificado(certificado)
+            CertificadoDeTeste.Remove(certificado)
         End Try
         Dim diag = String.Join(" / ", mensagens)
         ' FiscalManager's answer to the note: SEFAZ's 100, authorised
