@@ -45,6 +45,7 @@ namespace Pelvatra.PowerTouch
 			Clear = 2, Filled = 3, Gradient = 4, Paint = 5, asdExtraSmall = 6, asdFlatCorporateStyle = 7,
 			asdMenuBarAppearance = 8, asdNoneGradient = 9, asdRaised = 10, asdWindowsXPProfessional = 11,
 			asdAppearanceStyleStandard = DefaultStyle, asdAppearanceStyleXP = asdWindowsXPProfessional,
+			PowerButtonStyle = DefaultStyle, XP = asdWindowsXPProfessional,
 		}
 		
 		public enum asdBorderStyle
@@ -60,6 +61,7 @@ namespace Pelvatra.PowerTouch
 			Normal = Solid, Rectangle = Solid, asdBorder = Solid, asdBorderSolid = Solid, asdStandard = Solid,
 			Button = 5,
 			asdBorderSingle = Solid, asdBorderStyleNone = None,
+			asdFlat = Solid, Native = Button,
 		}
 		
 		public enum asdClickSound
@@ -72,7 +74,8 @@ namespace Pelvatra.PowerTouch
 			Default = Sound1, Normal = Sound1,
 			None = NoSound, asdNone = NoSound, asclkNoSound = NoSound, asdClickNone = NoSound, Disable = NoSound, Unavailable = NoSound,
 			asdClickSoundSystem = 3,
-			asdClickSoundNone = NoSound, asdClickSoundStandard = Sound1
+			asdClickSoundNone = NoSound, asdClickSoundStandard = Sound1,
+			asdNoYes = 4
 		}
 
 		public enum asdFlatStyle
@@ -90,6 +93,7 @@ namespace Pelvatra.PowerTouch
 			asdFlatOnMouseIn = Popup, asFSBorderHot = Popup,
 			Opaque = 6,
 			asdFlatStyleStandard = Standard,
+			asdSlim = 7,
 		}
 		
 		public enum asdGradientFillStyle
@@ -116,6 +120,7 @@ namespace Pelvatra.PowerTouch
 			Diagonal = 4, Haze = 5, Mirror = 6, Pulse = 7, asGSTLinearUp = 8, asdDoped = 9, asdDownMenuBarVariant = 10,
 			asdFromTopLeftToBottomRight = 11, asdLightInnerEdge = 12, asdReverse = 13, asdVertVariantTopUp = 14,
 			asdGradientStyleVariantInner = 15, asdGradientVertical = 16,
+			asdSecondaryHorizontal = 17, Reversed = asdReverse,
 		}
 		
 		public enum asdImageEffect
@@ -134,6 +139,7 @@ namespace Pelvatra.PowerTouch
 			FadeAlpha = 5, MoveDown1px_Right1px_FadeAlpha = 6, Sharpen = 7, Smooth = 8, Underline = 9, asUnderLine = Underline,
 			Zoom = 10, asdZoom = Zoom, asdGrayscale = 11, asdShrink = 12, whenMouseDown_ImageDisabled = 13,
 			asdImageEffectHotLight = Lighter, asdImageEffectSharpen = Sharpen, asdImageEffectDrop = 14, asdImageEffectRotateHorizontal = 15,
+			asdLighter = Lighter, Brighter = Lighter, asdCombination = 16,
 		}
 		
 		public enum asdTranslucentStyle
@@ -164,7 +170,8 @@ namespace Pelvatra.PowerTouch
 			asdDefault = PushButtonAndDropdownMenu, SplitButton = PushButtonAndDropdownMenu, asdSeparateMenuButton = PushButtonAndDropdownMenu,
 			PullDownMenu = DropdownMenu, asMenuButton = DropdownMenu,
 			Bar = 3, Triangle = 4, asdSmall = 5,
-			asdMenuButtonStyleRegular = PushButtonAndDropdownMenu, asdMenuButtonStyleUpDown = 6
+			asdMenuButtonStyleRegular = PushButtonAndDropdownMenu, asdMenuButtonStyleUpDown = 6,
+			asdDropDownButton = DropdownMenu
 		}
 		
 		public enum asdXPColorScheme
@@ -177,7 +184,7 @@ namespace Pelvatra.PowerTouch
 			Default = AutoDetect,
 			Color_Normal = Blue, XPDefault = Blue, asXPBlue = Blue, asdBlue = Blue,
 			None = 4, asdNone = None, asdXPNone = None, xpcNone = None, asdNoXPCorporateScheme = None,
-			asdXPBlue = Blue, asdXPColorSchemeBlue = Blue
+			asdXPBlue = Blue, asdXPColorSchemeBlue = Blue, Normal = Blue
 		}
 		
 		// Bevel is a width in pixels; not caring about it leaves the button's own width.
