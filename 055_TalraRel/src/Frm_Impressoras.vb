@@ -16,6 +16,22 @@ Public Class Frm_Impressoras
     End Sub
 
     ''' <summary>
+    ''' Lists the printers installed on this computer, the default one chosen.
+    ''' </summary>
+    Private Sub Frm_Impressoras_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            cbImpressora.Items.Clear()
+            For Each impressora As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
+                cbImpressora.Items.Add(impressora)
+            Next
+            cbImpressora.SelectedItem = New System.Drawing.Printing.PrinterSettings().PrinterName
+        Catch ex As Exception
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' KeyPreview is set in the designer, so this handler sees Enter and Escape before the combo
     ''' box does.
     ''' </summary>
