@@ -16193,8 +16193,8 @@ CREATE PROCEDURE [PedidosOnline_Consulta_Item_Codigo_Externo]
 @CodigoIntegracao int = NULL,
 @CodigoExterno varchar(100) = NULL
 AS
--- unused: @CodigoIntegracao (a product has one external code, [Estoque].[CodigoExterno], whichever integration sends it)
-SELECT TOP 1 [Código Produto] FROM [Estoque] WHERE [CodigoExterno] = @CodigoExterno
+-- the item an integration already entered under that external code (as the table order saves it)
+SELECT TOP 1 [Contador Unico] FROM [Movimentação] WHERE [CodigoIntegracao] = @CodigoIntegracao AND [CodigoExterno] = @CodigoExterno
 GO
 CREATE PROCEDURE [PedidosOnline_Consulta_Movimentacao_Mesa]
 @Mesa int = NULL
