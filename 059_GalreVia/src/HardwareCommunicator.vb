@@ -98,7 +98,12 @@ Public Class HardwareCommunicator
                 connection.Write(parameters.CommandBeforeRead)
             End If
 
-            connection.DiscardNull = True
+            ' Mono does not implement DiscardNull (setting it throws NotImplementedException): the
+            ' read goes on without it, the callers taking only the digits of what comes
+            Try
+                connection.DiscardNull = True
+            Catch ex As NotImplementedException
+            End Try
 
             ' Gives the device 200 ms to answer the command before reading. Read returns what has
             ' arrived, which may be fewer chars than requested.
@@ -118,7 +123,7 @@ Public Class HardwareCommunicator
             End If
         End Try
         
-        Return Convert.ToString(resultRead).Trim()
+        Return New String(resultRead).Trim()
         
     End Function
 

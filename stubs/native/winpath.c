@@ -5,11 +5,13 @@
 #define _GNU_SOURCE
 #include <dirent.h>
 #include <dlfcn.h>
+#include <errno.h>
 #include <fcntl.h>
 #include <stdarg.h>
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
+#include <sys/ioctl.h>
 #include <sys/stat.h>
 #include <sys/statvfs.h>
 #include <sys/time.h>
@@ -136,5 +138,22 @@ int gethostname(char *nome, size_t n)
     Dl_info chamador;
     if (r == 0 && dladdr(__builtin_return_address(0), &chamador) && chamador.dli_fname && strstr(chamador.dli_fname, "mono"))
         for (size_t i = 0; i < n && nome[i]; i++) if (nome[i] >= 'a' && nome[i] <= 'z') nome[i] -= 'a' - 'A';
+    return r;
+}
+/* A COM port here is a pseudo-terminal (stubs/Serial, the devices' stand-ins), which has no modem
+   lines: Mono's SerialPort sets RTS and DTR as it opens a port, and the terminal's refusal (ENOTTY)
+   failed the open. Those requests succeed on it, its lines reading as set. */
+int ioctl(int fd, unsigned long pedido, ...)
+{
+    va_list ap;
+    va_start(ap, pedido);
+    void *arg = va_arg(ap, void *);
+    va_end(ap);
+    REAL(int, ioctl, int, unsigned long, void *);
+    int r = real(fd, pedido, arg);
+    if (r == -1 && errno == ENOTTY && (pedido == TIOCMGET || pedido == TIOCMSET || pedido == TIOCMBIS || pedido == TIOCMBIC)) {
+        if (pedido == TIOCMGET) *(int *)arg = TIOCM_DTR | TIOCM_RTS | TIOCM_CTS | TIOCM_DSR | TIOCM_CD;
+        return 0;
+    }
     return r;
 }
