@@ -6272,6 +6272,7 @@ CREATE TABLE [Status CE] (
 )
 GO
 CREATE TABLE [Status Impressão] (
+[Contador] int IDENTITY(1,1) NOT NULL,
 [Destino] varchar(100) NULL,
 [Impresso] bit NULL DEFAULT 0,
 [Data] datetime NULL,
