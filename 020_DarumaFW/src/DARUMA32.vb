@@ -17,10 +17,11 @@ Module DARUMA32
 #End Region
 
     ''' <summary>
-    ''' pInfo is passed ByRef as an ANSI BSTR, so the DLL can hand back a new string.
+    ''' pInfo is passed ByVal, so the DLL fills the caller's space-filled buffer (Mono cannot
+    ''' marshal an ANSI BSTR).
     ''' </summary>
     Public Declare Function rRetornarInformacao_ECF_Daruma Lib "DarumaFrameWork.dll" (ByVal pIndice As String, _
-                                                                                      <MarshalAs(UnmanagedType.AnsiBStr)> ByRef pInfo As String) As Integer
+                                                                                      ByVal pInfo As String) As Integer
     Public Declare Function regAlteraValor_Daruma Lib "DarumaFrameWork.dll" (ByVal pszPathChave As String, _
                                                                              ByVal pszValor As String) As Integer
 
@@ -77,12 +78,33 @@ Module DARUMA32
 
     End Function
 
+    ''' <summary>
+    ''' Writes the application message the ECF prints: the program and its version on the first
+    ''' line, the second left empty. True only when both writes return 1.
+    ''' </summary>
     Public Function DarumaAlteraMensagemAplicativo() As Boolean
 
         Dim mRet As Boolean
 
-        mRet = True
+        mRet = False
 
+        Try
+
+            iRET = DARUMA32.Daruma_Registry_AplMensagem1("Mister Chef.net " & gVersaoSistema)
+
+            If iRET = 1 Then
+                iRET = DARUMA32.Daruma_Registry_AplMensagem2("")
+            End If
+
+            mRet = (iRET = 1)
+
+        Catch ex As Exception
+
+            mRet = False
+
+            MsgBox("Erro ao alterar registro ref. a mensagem aplicativo" & vbCrLf & ex.Message & vbCrLf & "código de retorno: " & iRET & ".", MsgBoxStyle.Exclamation, Nothing)
+
+        End Try
 
         Return mRet
 
