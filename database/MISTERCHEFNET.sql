@@ -10901,23 +10901,35 @@ CREATE PROCEDURE [Folha_Inventario_Insert_Registro_GERAL]
 @data datetime = NULL,
 @loja int = NULL
 AS
-INSERT INTO [Folha_Inventario] ([data], [loja]) VALUES (@data, @loja)
+-- the store's inventory sheet of the day: a line for each of its products that has none, opening with the
+-- closing stock of the product's last line before the day (its count, where it was counted)
+INSERT INTO [Folha_Inventario] ([data], [Código Produto], [codigo_produto], [loja], [preco], [preco_medio], [saldo_inicial], [inventariado], [data_atualizacao])
+SELECT @data, E.[Código Produto], E.[Código Produto], @loja, U.[preco], U.[preco_medio],
+CASE WHEN U.[inventariado] = 1 THEN ISNULL(U.[inventario], 0) ELSE ISNULL(U.[saldo_inicial], 0) + ISNULL(U.[entrada], 0) + ISNULL(U.[entrada_transferencia_loja], 0)
+- ISNULL(U.[venda], 0) - ISNULL(U.[saida_almoxarifado], 0) - ISNULL(U.[desperdicio], 0) - ISNULL(U.[saida_transferencia_loja], 0) END, 0, GETDATE()
+FROM [Estoque] E
+LEFT JOIN [Folha_Inventario] U ON U.[loja] = @loja AND U.[Código Produto] = E.[Código Produto]
+AND U.[data] = (SELECT MAX(X.[data]) FROM [Folha_Inventario] X WHERE X.[loja] = @loja AND X.[Código Produto] = E.[Código Produto] AND X.[data] < @data)
+WHERE E.[Loja] = @loja AND NOT EXISTS (SELECT 1 FROM [Folha_Inventario] F WHERE F.[loja] = @loja AND F.[Código Produto] = E.[Código Produto] AND F.[data] = @data)
 GO
 CREATE PROCEDURE [Folha_Inventario_Seleciona_Produtos]
 @loja int = NULL
 AS
-SELECT * FROM [Folha_Inventario] WHERE (@loja IS NULL OR [loja] = @loja)
+-- the store's products, whose sheet lines are filled up to the day
+SELECT [Código Produto] FROM [Estoque] WHERE [Loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_Seleciona_ultimo_registro]
 @Código_Produto float = NULL,
 @loja int = NULL
 AS
-SELECT * FROM [Folha_Inventario] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto) AND (@loja IS NULL OR [loja] = @loja)
+-- the product's last sheet line in the store
+SELECT * FROM [Folha_Inventario] WHERE (@Código_Produto IS NULL OR [Código Produto] = @Código_Produto) AND (@loja IS NULL OR [loja] = @loja) ORDER BY [data] DESC
 GO
 CREATE PROCEDURE [Folha_Inventario_Seleciona_Usa_FLI_Loja]
 @loja int = NULL
 AS
-SELECT * FROM [Folha_Inventario] WHERE (@loja IS NULL OR [loja] = @loja)
+-- whether the store keeps the inventory sheet
+SELECT [usa_fli] FROM [Lojas] WHERE [Código Loja] = @loja
 GO
 CREATE PROCEDURE [Folha_Inventario_update_desperdicio]
 @data datetime = NULL,

@@ -102,7 +102,7 @@ Partial Public Class ClasseFuncoesGerais
             sql = sql & Util.Numero.banco(Custo_UN, False) & "," & vbNewLine
             sql = sql & Util.Data.banco(CStr(Now), True) & vbNewLine
 
-            If (InserirAtualizaRegistro(ConexaoDados, sql, TemWEB)) Then
+            If Not InserirAtualizaRegistro(ConexaoDados, sql, TemWEB) Then
                 MsgBox("Erro ao atualizar folha de inventário", vbCritical, paf_nome)
                 Return Result
             End If
