@@ -116,13 +116,13 @@ namespace Microsoft.SqlServer.Management.Smo
 
         public string Name { get; }
 
-        // the files of the database, in one PRIMARY filegroup
+        // the data files of the database (the log is in no filegroup), in one PRIMARY filegroup
         public FileGroupCollection FileGroups
         {
             get
             {
                 var grupo = new FileGroup();
-                using (var cmd = new SqlCommand("SELECT name, filename FROM master..sysaltfiles WHERE dbid = @dbid ORDER BY fileid", servidor.ConnectionContext.Aberta()))
+                using (var cmd = new SqlCommand("SELECT name, filename FROM master..sysaltfiles WHERE dbid = @dbid AND groupid <> 0 ORDER BY fileid", servidor.ConnectionContext.Aberta()))
                 {
                     cmd.Parameters.AddWithValue("@dbid", id);
                     using (var r = cmd.ExecuteReader())

@@ -39,7 +39,9 @@ static class Catalogo
         $"IF(c.is_nullable = 'YES', 1, 0) AS isnullable, 0 AS iscomputed, 0 AS cdefault FROM information_schema.columns c WHERE c.table_schema = {b})";
 
     static string Bancos(string campos) => $"(SELECT {campos} FROM information_schema.schemata s WHERE s.schema_name NOT IN {Ocultos})";
-    static string Arquivo => "CONCAT(@@datadir, s.schema_name, '.mdf')";
+    // a database's data and log files, which sp_detach_db writes in the stand-in's data folder; a backslash before the
+    // file name, where the suite splits a server's path (its Windows form), and which Mono's programs read as a slash
+    static string Arquivo(string fim) => $"CONCAT(@@datadir, '\\', s.schema_name, '{fim}')";
 
     /// <summary>The catalogue view a table name stands for, as a derived table, or null.</summary>
     public static string Tabela(SchemaObjectName n, Tradutor t)
@@ -83,11 +85,12 @@ static class Catalogo
                 "UNION ALL SELECT 'real', 59, 59, 4 UNION ALL SELECT 'datetime', 61, 61, 8 UNION ALL SELECT 'date', 40, 40, 3 UNION ALL SELECT 'time', 41, 41, 5 " +
                 "UNION ALL SELECT 'char', 175, 175, 8000 UNION ALL SELECT 'varchar', 167, 167, 8000 UNION ALL SELECT 'nvarchar', 231, 231, 8000 UNION ALL SELECT 'ntext', 99, 99, 16 " +
                 "UNION ALL SELECT 'image', 34, 34, 16 UNION ALL SELECT 'varbinary', 165, 165, 8000)",
-            "sysdatabases" or "databases" => Bancos($"s.schema_name AS name, {Oid("s.schema_name", "''")} AS dbid, {Oid("s.schema_name", "''")} AS database_id, {Arquivo} AS filename, 0 AS status, 80 AS cmptlevel"),
+            "sysdatabases" or "databases" => Bancos($"s.schema_name AS name, {Oid("s.schema_name", "''")} AS dbid, {Oid("s.schema_name", "''")} AS database_id, {Arquivo(".mdf")} AS filename, 0 AS status, 80 AS cmptlevel"),
             // the sessions on the server, from MariaDB's: spid is the session's connection id
             "sysprocesses" => $"(SELECT p.id AS spid, {Oid("p.db", "''")} AS dbid, p.user AS loginame, '' AS nt_domain, '' AS nt_username, NOW() - INTERVAL p.time SECOND AS login_time, " +
                 "p.host AS hostname, p.command AS cmd, '' AS program_name, IF(p.command = 'Sleep', 'sleeping', 'runnable') AS status FROM information_schema.processlist p)",
-            "sysaltfiles" or "master_files" => Bancos($"{Oid("s.schema_name", "''")} AS dbid, {Oid("s.schema_name", "''")} AS database_id, 1 AS fileid, s.schema_name AS name, {Arquivo} AS filename, {Arquivo} AS physical_name"),
+            "sysaltfiles" or "master_files" => $"({Bancos($"{Oid("s.schema_name", "''")} AS dbid, {Oid("s.schema_name", "''")} AS database_id, 1 AS fileid, 1 AS groupid, s.schema_name AS name, {Arquivo(".mdf")} AS filename, {Arquivo(".mdf")} AS physical_name")} " +
+                $"UNION ALL {Bancos($"{Oid("s.schema_name", "''")}, {Oid("s.schema_name", "''")}, 2, 0, CONCAT(s.schema_name, '_log'), {Arquivo("_log.ldf")}, {Arquivo("_log.ldf")}")})",
             _ => null
         };
     }

@@ -720,7 +720,42 @@ class Executor : IDisposable
                     // as SQL Server, a database of that name already on the server is not attached over
                     if (Linhas("SELECT 1 FROM information_schema.schemata WHERE schema_name = " + Tradutor.L(db), new Tradutor(Analisar("SELECT 1"), this), e).Count > 0)
                         throw new ErroSql(1801, $"Database '{db}' already exists. Choose a different database name.");
-                    Exec("CREATE DATABASE IF NOT EXISTS " + Tradutor.Q(db));
+                    // the data file as sp_detach_db writes it (a Windows path is taken relative to run/), loaded into the new database
+                    string arq = Convert.ToString(args.FirstOrDefault(a => a.nome.Equals("@filename1", StringComparison.OrdinalIgnoreCase)).valor
+                        ?? args.Where(a => a.nome == "").ElementAtOrDefault(1).valor);
+                    if (!File.Exists(arq.Replace('\\', '/')))
+                        throw new ErroSql(5120, $"Unable to open the physical file \"{arq}\". Operating system error 2: \"2(The system cannot find the file specified.)\".");
+                    Exec("CREATE DATABASE " + Tradutor.Q(db));
+                    var p = System.Diagnostics.Process.Start(new System.Diagnostics.ProcessStartInfo("sh",
+                        new[] { "-c", "exec mariadb --socket=\"$0\" -uroot \"$1\" < \"$2\"", Servidor.Socket, db, arq.Replace('\\', '/') }) { RedirectStandardError = true });
+                    string erro = p.StandardError.ReadToEnd(); p.WaitForExit();
+                    if (p.ExitCode == 0) return (0, saidas);
+                    Exec("DROP DATABASE " + Tradutor.Q(db));
+                    Exec("DELETE FROM tds.procedimentos WHERE banco = " + Tradutor.L(db));
+                    throw new ErroSql(5172, $"The header for file '{arq}' is not a valid database file header. {erro}");
+                }
+            case "sp_detach_db":
+                {
+                    // the database's content into its files in the stand-in's data folder, as the catalogue lists them: the
+                    // data file holds its tables, rows and views as mariadb-dump writes them, then its procedures, and
+                    // sp_attach_db loads it again; then the database is taken off the server
+                    using var c = new MySqlCommand("SELECT schema_name, @@datadir FROM information_schema.schemata WHERE schema_name = @b", cn);
+                    c.Parameters.AddWithValue("@b", Convert.ToString(args[0].valor));
+                    string db, pasta;
+                    using (var r = c.ExecuteReader())
+                    {
+                        if (!r.Read()) throw new ErroSql(15010, $"The database '{args[0].valor}' does not exist. Supply a valid database name. To see available databases, use sys.databases.");
+                        db = r.GetString(0); pasta = r.GetString(1);
+                    }
+                    string mdf = Path.Combine(pasta, db + ".mdf");
+                    Dump(mdf, db);
+                    c.CommandText = "SELECT CONCAT('INSERT INTO tds.procedimentos VALUES (DATABASE(), X''', HEX(nome), ''', ', QUOTE(tipo), ', X''', HEX(texto), ''', ', QUOTE(criado), ');') FROM tds.procedimentos WHERE banco = @b";
+                    var procedimentos = new List<string> { "DELETE FROM tds.procedimentos WHERE banco = DATABASE();" };
+                    using (var r = c.ExecuteReader()) while (r.Read()) procedimentos.Add(r.GetString(0));
+                    File.AppendAllLines(mdf, procedimentos);
+                    File.WriteAllText(Path.Combine(pasta, db + "_log.ldf"), $"-- {db} detached {DateTime.Now:yyyy-MM-dd HH:mm:ss}\n");
+                    Exec("DROP DATABASE " + Tradutor.Q(db));
+                    Exec("DELETE FROM tds.procedimentos WHERE banco = " + Tradutor.L(db));
                     return (0, saidas);
                 }
             case "sp_helpindex":
@@ -741,7 +776,7 @@ class Executor : IDisposable
             case "sp_linkedservers":
                 Consulta("SELECT CAST(NULL AS CHAR(128)) AS SRV_NAME, CAST(NULL AS CHAR(128)) AS SRV_PROVIDERNAME, CAST(NULL AS CHAR(128)) AS SRV_PRODUCT, CAST(NULL AS CHAR(128)) AS SRV_DATASOURCE FROM DUAL WHERE 1 = 0", new Tradutor(Analisar("SELECT 1"), this), e);
                 return (0, saidas);
-            case "sp_detach_db": case "sp_addlinkedserver": case "sp_addlinkedsrvlogin": case "sp_dropserver": case "sp_droplinkedsrvlogin":
+            case "sp_addlinkedserver": case "sp_addlinkedsrvlogin": case "sp_dropserver": case "sp_droplinkedsrvlogin":
             case "sp_serveroption": case "sp_addserver": case "sp_configure": case "sp_dboption": case "sp_reset_connection":
             case "sp_addextendedproperty": case "sp_updateextendedproperty": case "sp_dropextendedproperty": case "sp_fulltext_database":
             case "sp_addrolemember": case "sp_grantdbaccess": case "sp_addlogin": case "sp_changedbowner": case "sp_bindefault":
@@ -818,19 +853,22 @@ class Executor : IDisposable
     {
         string db = bk.DatabaseName.Value ?? Convert.ToString(Avaliar(bk.DatabaseName.ValueExpression, tr, e));
         foreach (var d in bk.Devices)
-        {
-            string arq = Convert.ToString(Avaliar(d.PhysicalDevice, tr, e)).Replace('\\', '/');
-            Directory.CreateDirectory(Path.GetDirectoryName(Path.GetFullPath(arq)) ?? ".");
-            var p = System.Diagnostics.Process.Start(new System.Diagnostics.ProcessStartInfo("mariadb-dump",
-                new[] { "--socket=" + Servidor.Socket, "-uroot", "--single-transaction", "--routines", "--databases", db, "--result-file=" + arq }) { RedirectStandardError = true });
-            string erro = p.StandardError.ReadToEnd(); p.WaitForExit();
-            if (p.ExitCode != 0) throw new ErroSql(3201, $"Cannot open backup device '{arq}'. {erro}");
-        }
+            Dump(Convert.ToString(Avaliar(d.PhysicalDevice, tr, e)).Replace('\\', '/'), "--databases", db);
         // WITH STATS: the progress messages, here once the copy is whole
         if (bk.Options.Any(o => o.OptionKind == BackupOptionKind.Stats))
             w.Mensagem(false, 3211, 0, "100 percent processed.");
         w.Mensagem(false, 4035, 0, $"Processed database '{db}'.");
         w.Mensagem(false, 3014, 0, "BACKUP DATABASE successfully processed.");
+    }
+
+    /// <summary>A database written to a file by mariadb-dump, as BACKUP and sp_detach_db write it.</summary>
+    static void Dump(string arq, params string[] banco)
+    {
+        Directory.CreateDirectory(Path.GetDirectoryName(Path.GetFullPath(arq)) ?? ".");
+        var p = System.Diagnostics.Process.Start(new System.Diagnostics.ProcessStartInfo("mariadb-dump",
+            new[] { "--socket=" + Servidor.Socket, "-uroot", "--single-transaction", "--routines", "--result-file=" + arq }.Concat(banco)) { RedirectStandardError = true });
+        string erro = p.StandardError.ReadToEnd(); p.WaitForExit();
+        if (p.ExitCode != 0) throw new ErroSql(3201, $"Cannot open backup device '{arq}'. {erro}");
     }
 
     string ColunaDdl(ColumnDefinition c, Tradutor tr, List<string> extras, HashSet<string> chaves, string tabela)
