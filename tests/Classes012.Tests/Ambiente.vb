@@ -76,6 +76,27 @@ Public Module Ambiente
     End Sub
 
     ''' <summary>
+    ''' A database's data and log files on the SQL Server stand-in (master..sysaltfiles) linked as
+    ''' C:\Ms\MisterChefNet\Dados\&lt;nome&gt;.MDF and &lt;nome&gt;_log.LDF, where the suite keeps its
+    ''' databases' files, both in the working folder and in the stand-in's (run/, where it takes
+    ''' Windows paths); returns the links.
+    ''' </summary>
+    Public Function LigaArquivosDoBanco(ByVal banco As String, ByVal nome As String) As List(Of String)
+        Dim arquivos = Consulta("SELECT FL.FILENAME FROM MASTER..SYSDATABASES BD INNER JOIN MASTER..SYSALTFILES FL ON (BD.DBID = FL.DBID) WHERE BD.NAME = '" & banco & "' ORDER BY FILEID")
+        Dim links As New List(Of String)
+        For Each dados In {Path.Combine(Pasta, "C:/Ms/MisterChefNet/Dados"), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../run/C:/Ms/MisterChefNet/Dados")}
+            Directory.CreateDirectory(dados)
+            For i = 0 To 1
+                Dim link = Path.GetFullPath(Path.Combine(dados, nome & {".MDF", "_log.LDF"}(i)))
+                File.Delete(link)
+                symlink(CStr(arquivos.Rows(i)(0)).Replace("\", "/"), link)
+                links.Add(link)
+            Next
+        Next
+        Return links
+    End Function
+
+    ''' <summary>
     ''' Runs acao and closes each message box it shows, as a user pressing OK; returns their texts.
     ''' </summary>
     Public Function FechandoMensagens(ByVal acao As Action) As List(Of String)

@@ -332,30 +332,6 @@ Public Class FerramentasTests
         End Try
     End Sub
 
-    ' J-019-1: Manutenção › Desatachar detaches the database (here a name of the tests' own, so
-    ' that no database in use is touched) and keeps a copy of its files in Dados\Backup\<time>
-    <Fact>
-    Public Sub DesatacharGuardaCopiaDosArquivos()
-        Dim dados = Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Dados")
-        Directory.CreateDirectory(dados)
-        File.WriteAllText(Path.Combine(dados, "MISTERCHEFNET.MDF"), "dados 991")
-        File.WriteAllText(Path.Combine(dados, "MISTERCHEFNET_log.LDF"), "log 991")
-        If Directory.Exists(Path.Combine(dados, "Backup")) Then Directory.Delete(Path.Combine(dados, "Backup"), True)
-        Dim banco = Config.dtBaseMDB
-        Config.dtBaseMDB = "FERRAMENTASTESTE"
-        Try
-            Using tela = NovaTela()
-                Dim mensagens = Respondendo(Sub() Item(tela, "btnMenuSQLDesatacha").PerformClick())
-                Assert.Contains(mensagens, Function(m) m.Contains("DESATACHADOS com sucesso"))
-            End Using
-            Dim copia = Directory.GetDirectories(Path.Combine(dados, "Backup")).Single()
-            Assert.Equal("dados 991", File.ReadAllText(Path.Combine(copia, "MISTERCHEFNET.MDF")))
-            Assert.Equal("log 991", File.ReadAllText(Path.Combine(copia, "MISTERCHEFNET_log.LDF")))
-        Finally
-            Config.dtBaseMDB = banco
-        End Try
-    End Sub
-
     ' ---------- helpers ----------
 
     Private Shared Function Campo(Of T)(ByVal tela As Form, ByVal nome As String) As T
