@@ -731,7 +731,7 @@ class Executor : IDisposable
                     string erro = p.StandardError.ReadToEnd(); p.WaitForExit();
                     if (p.ExitCode == 0) return (0, saidas);
                     Exec("DROP DATABASE " + Tradutor.Q(db));
-                    Exec("DELETE FROM tds.procedimentos WHERE banco = " + Tradutor.L(db));
+                    using (var d = new MySqlCommand("DELETE FROM tds.procedimentos WHERE banco = @b", cn)) { d.Parameters.AddWithValue("@b", db); d.ExecuteNonQuery(); }
                     throw new ErroSql(5172, $"The header for file '{arq}' is not a valid database file header. {erro}");
                 }
             case "sp_detach_db":
@@ -755,7 +755,8 @@ class Executor : IDisposable
                     File.AppendAllLines(mdf, procedimentos);
                     File.WriteAllText(Path.Combine(pasta, db + "_log.ldf"), $"-- {db} detached {DateTime.Now:yyyy-MM-dd HH:mm:ss}\n");
                     Exec("DROP DATABASE " + Tradutor.Q(db));
-                    Exec("DELETE FROM tds.procedimentos WHERE banco = " + Tradutor.L(db));
+                    c.CommandText = "DELETE FROM tds.procedimentos WHERE banco = @b";
+                    c.ExecuteNonQuery();
                     return (0, saidas);
                 }
             case "sp_helpindex":
