@@ -26,6 +26,8 @@ shopt -s nullglob
 main=("$here/MISTERCHEFNET.sql" "$here"/MISTERCHEFNET.*.sql)
 load MISTERCHEFNET "${main[@]}"
 load MISTERCHEFNETFOTOS "$here/MISTERCHEFNETFOTOS.sql"
+# the photo database under the name the quick backup gives it
+load SELLERIONETFOTOS "$here/MISTERCHEFNETFOTOS.sql"
 load DRAVEDEX "${main[@]}"
 load SELLERIONET "${main[@]}"
 # the vendor's support database, which 019's support screens reach through the consultasmaster service

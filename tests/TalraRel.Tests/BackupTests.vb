@@ -40,10 +40,10 @@ Public Class BackupTests
             CType(Tela.Membro(principal, "Timer1"), Timer).Dispose()
         End Try
 
-        Dim copia = Directory.GetDirectories(pasta).Single()
-        Dim arquivos = Directory.GetFiles(copia).Select(Function(f) Path.GetFileName(f).ToUpperInvariant()).OrderBy(Function(f) f)
-        Assert.Equal({"MISTERCHEFNET.MDF", "MISTERCHEFNET_LOG.LDF"}, arquivos)
-        Assert.Contains(Bairro, File.ReadAllText(Directory.GetFiles(copia, "*.mdf").Single()))
+        ' the photo database's two files beside them (in the next second's folder, where the clock turned)
+        Dim arquivos = Directory.GetFiles(pasta, "*", SearchOption.AllDirectories).Select(Function(f) Path.GetFileName(f).ToUpperInvariant()).OrderBy(Function(f) f)
+        Assert.Equal({"MISTERCHEFNET.MDF", "MISTERCHEFNET_LOG.LDF", "SELLERIONETFOTOS.MDF", "SELLERIONETFOTOS_LOG.LDF"}, arquivos)
+        Assert.Contains(Bairro, File.ReadAllText(Directory.GetFiles(pasta, "misterchefnet.mdf", SearchOption.AllDirectories).Single()))
         ' the database is back on the server with its rows
         Assert.True(ComCLS.ProcuraCampos1("Bairro", Config.ConexaoDados, "SELECT [Bairro] FROM [Bairros] WHERE [Código Bairro] = 992153"))
         Assert.Equal(Bairro, ComCLS.Retorno1)
