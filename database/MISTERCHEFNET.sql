@@ -11555,8 +11555,9 @@ CREATE PROCEDURE [GetProdutosAdicionais]
 @IsAdcional bit = NULL,
 @IsFracionado bit = NULL
 AS
--- the table's item line @Contador being cancelled, with its add-ons (@IsAdcional 1) and the other parts of its fraction (@IsFracionado 1)
-SELECT M.* FROM [Movimentação] M
+-- the table's item line @Contador being cancelled, with its add-ons (@IsAdcional 1) and the other parts of its fraction (@IsFracionado 1);
+-- [Tipo] is the print point the item went to, whose kitchens (COZINHA) the cancellation slip also goes to
+SELECT M.*, M.[Local Impressão] AS [Tipo] FROM [Movimentação] M
 WHERE M.[MESA] = @Mesa
 AND (M.[Contador Inteiros] = @Contador
 OR (@IsFracionado = 1 AND M.[id_fracao] IS NOT NULL AND M.[id_fracao] = (SELECT MAX(F.[id_fracao]) FROM [Movimentação] F WHERE F.[MESA] = @Mesa AND F.[Contador Inteiros] = @Contador)))

@@ -178,6 +178,80 @@ Public Class ComandasTests
         End Try
     End Sub
 
+    ' J-001-1: a handheld asks for a GUID, then registers with it; a second handheld past the
+    ' pocket licence count (Licenca_Pocket = 1) is refused
+    <Fact>
+    Public Sub RegistroDeColetoresLimitadoPelaLicenca()
+        Configura()
+        Ambiente.Consulta("DELETE FROM [Coletores] WHERE [Pocket] = 1 OR [Coletor] IN ('71', '72')")
+        Try
+            Dim guid = Solicita("GUID71.txt", "").Trim()
+            Assert.True(System.Guid.TryParse(guid, Nothing), guid)
+            Assert.Equal("1", Solicita("registro71.txt", "1" & vbCrLf & "POCKET 71" & vbCrLf & "71" & vbCrLf & "1" & vbCrLf & guid).Trim())
+            Dim coletor = Ambiente.Consulta("SELECT [GUID], [Código Garçom], [Pocket] FROM [Coletores] WHERE [Coletor] = '71'")
+            Assert.Equal(1, coletor.Rows.Count)
+            Assert.Equal(guid.ToUpper(), CStr(coletor.Rows(0)(0)).ToUpper())
+            Assert.True(CBool(coletor.Rows(0)(2)))
+            Assert.Equal("Maximo de coletores atingido.", Solicita("registro72.txt", "1" & vbCrLf & "POCKET 72" & vbCrLf & "72" & vbCrLf & "1" & vbCrLf & System.Guid.NewGuid().ToString()).Trim())
+            Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Coletores] WHERE [Coletor] = '72'").Rows.Count)
+        Finally
+            Ambiente.Consulta("DELETE FROM [Coletores] WHERE [Coletor] IN ('71', '72')")
+        End Try
+    End Sub
+
+    ' J-001-9: the happy-hour check prices a table's happy-hour item down by the items that
+    ' discount it (2 x 10,00 less 5,00 makes 7,50 each)
+    <Fact>
+    Public Sub HappyHourAbateOPrecoDoItem()
+        Configura()
+        Const Happy As Integer = 9511, Abate As Integer = 9512
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Happy & ", " & Abate & ")")
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Loja], [Produto Happy Hour], [Abate Produto Happy Hour], [Codigo Happy Hour]) VALUES " &
+                          "(" & Happy & ", 'CHOPP HAPPY', 1, 1, 0, 0), (" & Abate & ", 'PORCAO HAPPY', 1, 0, 1, " & Happy & ")")
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Preço Original], [Contador Inteiros]) VALUES " &
+                          "(" & Mesa & ", 1, " & Happy & ", 'CHOPP HAPPY', 2, 10, 10, 1), (" & Mesa & ", 1, " & Abate & ", 'PORCAO HAPPY', 1, 5, 5, 2)")
+        Try
+            Assert.StartsWith("1", Solicita("Happyhour7.txt", Mesa & vbCrLf & Happy))
+            Assert.Equal(7.5D, CDec(Ambiente.Consulta("SELECT [Preço] FROM [Movimentação] WHERE [Mesa] = " & Mesa & " AND [Código Produto] = " & Happy).Rows(0)(0)))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Happy & ", " & Abate & ")")
+        End Try
+    End Sub
+
+    ' J-001-5: a handheld cancels a table's item (lines: terminal, print sector, sale type, table,
+    ' operator, reason, item counter): the item leaves the table and its cancellation slip is
+    ' spooled for the till's printer
+    <Fact>
+    Public Sub CancelamentoTiraOItemEImprimeOComprovante()
+        Configura()
+        ' the mode a waiter's sign-in leaves (Funcoes_ADM.ChecaInicioPrograma)
+        Configuracoes.Config.msMODO_SISTEMA = Configuracoes.ModoSistema.Comanda
+        Directory.CreateDirectory(Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas/Setores"))
+        File.WriteAllText(Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas/Setores/Setor1.ini"), "")
+        Dim spool = Path.Combine(Ambiente.Pasta, "C:/Ms/Spool")
+        For Each arquivo In Directory.GetFiles(spool)
+            File.Delete(arquivo)
+        Next
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço], [Data/Hora]) VALUES " &
+                          "(" & Mesa & ", 1, '101', 'CHOPP 300ML', 2, 8.5, 1, 1, GETDATE()), (" & Mesa & ", 1, '202', 'PICANHA', 1, 59.9, 2, 1, GETDATE())")
+        Try
+            Dim resposta As String = ""
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() resposta = Solicita("Cancelamento7.txt", "7" & vbCrLf & "1" & vbCrLf & "Mesa" & vbCrLf & Mesa & vbCrLf & "1" & vbCrLf & "DESISTIU" & vbCrLf & "2"))
+            Assert.True(resposta.StartsWith("1"), resposta & " | " & String.Join(" | ", mensagens))
+            Dim itens = Ambiente.Consulta("SELECT [Código Produto] FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Assert.Equal(1, itens.Rows.Count)
+            Assert.Equal("101", CStr(itens.Rows(0)(0)))
+            Dim comprovante = String.Join("", Directory.GetFiles(spool).Select(Function(a) File.ReadAllText(a)))
+            Assert.Contains("CANCEL. DE PRODUTO", comprovante)
+            Assert.Contains("PICANHA", comprovante)
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        End Try
+    End Sub
+
     ' the settings the program reads at Load (ConfiguracaoMrCHEF), through its own ComCLS
     Private Shared Sub Configura()
         Dim comCls = CType(Modulo.GetField("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
@@ -202,10 +276,13 @@ Public Class ComandasTests
             campo.SetValue(adm, Activator.CreateInstance(campo.FieldType))
         Next
         GetType(FRM_Adm).GetMethod("InitializeComponent", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(adm, Nothing)
+        ' its timer's tick checks the licence again (Verifica_Seguranca_Local) and ends the program:
+        ' a message box shown during the pass would let it tick
+        Dim relogio = CType(GetType(FRM_Adm).GetProperty("Timer1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(adm), Windows.Forms.Timer)
+        relogio.Enabled = False
         Try
             GetType(FRM_Adm).GetMethod("Verifica_Solicitacoes", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(adm, Nothing)
         Finally
-            CType(GetType(FRM_Adm).GetProperty("Timer1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(adm), Windows.Forms.Timer).Enabled = False
             adm.Dispose()
         End Try
         Assert.False(File.Exists(pedido))
