@@ -1,4 +1,4 @@
-// Stands in for SQL Server's catalogue: sysobjects, syscolumns, master..sysdatabases/sysaltfiles/sysprocesses,
+// Stands in for SQL Server's catalogue: sysobjects, syscolumns, sysusers, master..sysdatabases/sysaltfiles/sysprocesses,
 // INFORMATION_SCHEMA views, OBJECT_ID, OBJECTPROPERTY and COLUMNPROPERTY, written as queries over
 // MariaDB's information_schema and the stand-in's own table of procedures (tds.procedimentos).
 // Object ids are a hash of database and name; tables keep their T-SQL name in their comment.
@@ -77,6 +77,8 @@ static class Catalogo
             "tables" when esquema == "sys" => $"(SELECT * FROM {SysObjects(b)} AS o WHERE o.xtype = 'U')",
             "procedures" when esquema == "sys" => $"(SELECT * FROM {SysObjects(b)} AS o WHERE o.xtype = 'P')",
             "syscolumns" or "columns" => SysColumns(b),
+            // the database's users: its owner dbo, whose uid every object of sysobjects has
+            "sysusers" or "database_principals" => "(SELECT 1 AS uid, 1 AS principal_id, 'dbo' AS name)",
             "sysindexes" or "indexes" => $"(SELECT {Oid("s.table_name", b)} AS id, {Oid("s.table_name", b)} AS object_id, {NomeRestricao("s.index_name", "s.table_name")} AS name, " +
                 $"IF(s.index_name = 'PRIMARY', 1, 2) AS indid, IF(s.index_name = 'PRIMARY', 1, 0) AS is_primary_key, 1 - MIN(s.non_unique) AS is_unique FROM information_schema.statistics s WHERE s.table_schema = {b} GROUP BY s.table_name, s.index_name)",
             "syscomments" => $"(SELECT {Oid("p.nome", b)} AS id, p.texto AS text, 1 AS colid FROM tds.procedimentos p WHERE p.banco = {b})",

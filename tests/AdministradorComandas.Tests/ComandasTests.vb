@@ -252,6 +252,83 @@ Public Class ComandasTests
         End Try
     End Sub
 
+    ' J-001-13: a handheld asks for the menu: the till's own server (here 127.0.0.1, database
+    ' COMANDASLOCAL) gets the menu tables of the main server's database in place of its old rows
+    <Fact>
+    Public Sub CardapioCopiadoDoServidor()
+        Configura()
+        Dim tabelas = {"ComboEstoque", "ComboSubgrupo", "Combo", "Funcionários", "Funcionários Acesso", "Observações", "Grupo Subgrupo", "Motivos Cancelamento", "Observações Subgrupos", "Setores de Impressão RF", "EstoqueFornecedores", "Estoque"}
+        Bancos.CriaBanco("COMANDASLOCAL", tabelas)
+        Bancos.Executa("COMANDASLOCAL", "INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Loja]) VALUES (9521, 'PRODUTO ANTIGO', 1)")
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 9522")
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Loja], [Preço Venda]) VALUES (9522, 'PRODUTO NOVO', 1, 12.5)")
+        Dim config = GetType(Configuracoes.Config)
+        Dim campos = {"ServidorDadosLocal", "BancoDadosLocal", "ConexaoDadosLocal"}
+        Dim antes = campos.Select(Function(c) config.GetField(c).GetValue(Nothing)).ToArray()
+        Configuracoes.Config.ServidorDadosLocal = "127.0.0.1"
+        Configuracoes.Config.BancoDadosLocal = "COMANDASLOCAL"
+        Configuracoes.Config.ConexaoDadosLocal = "data source=127.0.0.1;database=COMANDASLOCAL; UID=sa; pwd=" & Ambiente.Senha & ";Pooling = false;TimeOut=300"
+        Try
+            Dim resposta As String = ""
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() resposta = Solicita("Cardapio7.txt", ""))
+            Assert.True(resposta.StartsWith("1"), resposta & " | " & String.Join(" | ", mensagens))
+            Dim estoque As New DataTable
+            Using da As New SqlClient.SqlDataAdapter("SELECT [Código Produto], [Nome Produto], [Preço Venda] FROM [Estoque] ORDER BY [Código Produto]", Configuracoes.Config.ConexaoDadosLocal)
+                da.Fill(estoque)
+            End Using
+            Assert.DoesNotContain(estoque.Rows.Cast(Of DataRow), Function(r) CStr(r(1)) = "PRODUTO ANTIGO")
+            Dim novo = estoque.Select("[Código Produto] = 9522")
+            Assert.Equal(1, novo.Length)
+            Assert.Equal(12.5D, CDec(novo(0)(2)))
+        Finally
+            For i = 0 To campos.Length - 1
+                config.GetField(campos(i)).SetValue(Nothing, antes(i))
+            Next
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 9522")
+            Bancos.Executa("master", "DROP DATABASE [COMANDASLOCAL]")
+        End Try
+    End Sub
+
+    ' J-001-14: the window lists the requests waiting in the folder (one not yet complete stays
+    ' there); Minimizar hides it, and Fechar asks first: answered No, the program goes on
+    <Fact>
+    Public Sub ListaDePendentesEBotoes()
+        Configura()
+        Dim pendente = Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas/espera7.txt")
+        File.WriteAllText(pendente, "MESA")
+        Dim adm = Tela()
+        Try
+            adm.Show()
+            GetType(FRM_Adm).GetMethod("Verifica_Solicitacoes", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(adm, Nothing)
+            Dim lista = CType(Membro(adm, "ListView1"), Windows.Forms.ListView)
+            Assert.Contains(lista.Items.Cast(Of Windows.Forms.ListViewItem), Function(i) i.Text = "espera7.txt")
+            Assert.True(File.Exists(pendente))
+            CType(Membro(adm, "BotaoMinizar"), Windows.Forms.Button).PerformClick()
+            Assert.False(adm.Visible)
+            ' shown again, as the tray icon's Exibir does (ShowFormSelect)
+            adm.Show()
+            Dim perguntas As New List(Of String)
+            Dim relogio As New Windows.Forms.Timer With {.Interval = 100}
+            AddHandler relogio.Tick, Sub()
+                                         For Each caixa In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                             perguntas.Add(String.Join("|", caixa.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(caixa)))))
+                                             caixa.Controls.OfType(Of Windows.Forms.Button)().First(Function(b) b.DialogResult = Windows.Forms.DialogResult.No).PerformClick()
+                                         Next
+                                     End Sub
+            relogio.Start()
+            Try
+                CType(Membro(adm, "BotaoFechar"), Windows.Forms.Button).PerformClick()
+            Finally
+                relogio.Dispose()
+            End Try
+            Assert.Contains(perguntas, Function(p) p.Contains("Deseja encerrar o administrador de comandas ?"))
+            Assert.True(adm.Visible)
+        Finally
+            adm.Dispose()
+            File.Delete(pendente)
+        End Try
+    End Sub
+
     ' the settings the program reads at Load (ConfiguracaoMrCHEF), through its own ComCLS
     Private Shared Sub Configura()
         Dim comCls = CType(Modulo.GetField("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
@@ -264,12 +341,8 @@ Public Class ComandasTests
         End Get
     End Property
 
-    ' drops a request, runs one pass of the form's polling and returns the answer
-    Private Function Solicita(ByVal nome As String, ByVal texto As String) As String
-        Dim pedido = Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas", nome)
-        Dim arqResposta = Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas/Resp", nome)
-        File.Delete(arqResposta)
-        File.WriteAllText(pedido, texto)
+    ' the form as its constructor leaves it after the licence check
+    Private Shared Function Tela() As FRM_Adm
         Dim adm = CType(FormatterServices.GetUninitializedObject(GetType(FRM_Adm)), FRM_Adm)
         GetType(Windows.Forms.Form).GetConstructor(Type.EmptyTypes).Invoke(adm, Nothing)
         For Each campo In GetType(FRM_Adm).GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.Name = "_json" OrElse f.Name = "ComSEG")
@@ -277,9 +350,22 @@ Public Class ComandasTests
         Next
         GetType(FRM_Adm).GetMethod("InitializeComponent", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(adm, Nothing)
         ' its timer's tick checks the licence again (Verifica_Seguranca_Local) and ends the program:
-        ' a message box shown during the pass would let it tick
-        Dim relogio = CType(GetType(FRM_Adm).GetProperty("Timer1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(adm), Windows.Forms.Timer)
-        relogio.Enabled = False
+        ' a message box shown during a pass would let it tick
+        CType(Membro(adm, "Timer1"), Windows.Forms.Timer).Enabled = False
+        Return adm
+    End Function
+
+    Private Shared Function Membro(ByVal adm As FRM_Adm, ByVal nome As String) As Object
+        Return GetType(FRM_Adm).GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(adm)
+    End Function
+
+    ' drops a request, runs one pass of the form's polling and returns the answer
+    Private Function Solicita(ByVal nome As String, ByVal texto As String) As String
+        Dim pedido = Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas", nome)
+        Dim arqResposta = Path.Combine(Ambiente.Pasta, "C:/Ms/Comandas/Resp", nome)
+        File.Delete(arqResposta)
+        File.WriteAllText(pedido, texto)
+        Dim adm = Tela()
         Try
             GetType(FRM_Adm).GetMethod("Verifica_Solicitacoes", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(adm, Nothing)
         Finally
