@@ -312,7 +312,7 @@ Public Class ComandasTests
             AddHandler relogio.Tick, Sub()
                                          For Each caixa In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
                                              perguntas.Add(String.Join("|", caixa.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(caixa)))))
-                                             caixa.Controls.OfType(Of Windows.Forms.Button)().First(Function(b) b.DialogResult = Windows.Forms.DialogResult.No).PerformClick()
+                                             caixa.Controls.OfType(Of Windows.Forms.Button)().First(Function(b) b.Text.Replace("&", "") = "No").PerformClick()
                                          Next
                                      End Sub
             relogio.Start()

@@ -219,4 +219,152 @@ Public Class TerminaisTests
             Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'FECHAMENTO')")
         End Try
     End Sub
+    ' J-028-8: a prepaid card's balance asked from a terminal (code 71): its credit less what it
+    ' has consumed (50,00 - 2 x 8,50)
+    <Fact>
+    Public Sub SaldoDoCartaoPrePago()
+        Inicia()
+        Const Cartao As Integer = 9251
+        Dim prePago = Configuracoes.Config.Config_Cartao_Pre_Pago, servico = Configuracoes.Config.Config_Vendas_Cobrar_Servico
+        Configuracoes.Config.Config_Cartao_Pre_Pago = True
+        Configuracoes.Config.Config_Vendas_Cobrar_Servico = False
+        Ambiente.Consulta("DELETE FROM [Cartoes Gerados] WHERE [Cartão] = " & Cartao)
+        Ambiente.Consulta("DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = " & Cartao)
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Cartao)
+        Ambiente.Consulta("INSERT INTO [Cartoes Gerados] ([Cartão], [Nome Cliente], [Código Cliente], [Loja Cliente]) VALUES (" & Cartao & ", 'CLIENTE RF', " & Cartao & ", 1)")
+        Ambiente.Consulta("INSERT INTO [Conta Corrente Assinada] ([Código Cliente], [Loja], [Entrada], [Saida], [Deletado]) VALUES (" & Cartao & ", 1, 50, 0, 0)")
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros]) VALUES (" & Cartao & ", 1, '101', 'CHOPP 300ML', 2, 8.5, 1)")
+        Try
+            Dim log = Terminal_("71 " & Terminal & " " & Cartao)
+            Assert.True(log.Contains("Saldo: 33,00"), log)
+        Finally
+            Configuracoes.Config.Config_Cartao_Pre_Pago = prePago
+            Configuracoes.Config.Config_Vendas_Cobrar_Servico = servico
+            Ambiente.Consulta("DELETE FROM [Cartoes Gerados] WHERE [Cartão] = " & Cartao)
+            Ambiente.Consulta("DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = " & Cartao)
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Cartao)
+        End Try
+    End Sub
+
+    ' J-028-9: "Cardápio" sends the products to the terminals as entries (product code + 32),
+    ' after the code ranges are confirmed, and lists them in the window's grid
+    <Fact>
+    Public Sub CardapioEnviadoAosTerminais()
+        Inicia()
+        Const Prato As Integer = 795
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Prato)
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Loja], [Não Exibir no Cardápio]) VALUES (" & Prato & ", 'PRATO RF', 1, 0)")
+        Dim tela = NovaTela()
+        Try
+            Dim log = Botao(tela, "BtCardapio")
+            Assert.True(log.Contains("entrada " & (Prato + 32) & ": PRATO RF") AndAlso log.Contains("envia entradas 10 a 3079"), log)
+            Dim grade = CType(Membro(tela, "GridControl3").DataSource, DataTable)
+            Assert.Contains(grade.Rows.Cast(Of DataRow), Function(r) CInt(r("Posicao")) = Prato + 32)
+        Finally
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Prato)
+        End Try
+    End Sub
+
+    ' J-028-10: "Menus" sends the function menu (3072 to 3087, Saldo with prepaid cards); with
+    ' RF.ini's Arvore=1 the menu goes as a tree, with the observations in their own folder
+    <Fact>
+    Public Sub MenusEArvoreDeObservacoes()
+        Inicia()
+        Const Observacao As Integer = 899
+        Dim prePago = Configuracoes.Config.Config_Cartao_Pre_Pago
+        Configuracoes.Config.Config_Cartao_Pre_Pago = True
+        Dim rf = Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/RF.ini")
+        Ambiente.Consulta("DELETE FROM [Observações] WHERE [Código Observação] = " & Observacao)
+        Ambiente.Consulta("INSERT INTO [Observações] ([Código Observação], [Observação]) VALUES (" & Observacao & ", 'SEM CEBOLA')")
+        Dim tela = NovaTela()
+        Try
+            Dim log = Botao(tela, "BtMenus")
+            Assert.True(log.Contains("entrada 3072: Pedido") AndAlso log.Contains("entrada 3077: Saldo") AndAlso log.Contains("envia entradas 3072 a 3087"), log)
+            File.WriteAllLines(rf, {"[CONFIGURACOES GERAIS]", "Arvore=1"})
+            log = Botao(tela, "BtCardapio")
+            Dim arvore = log.Substring(log.IndexOf("arvore: abre #OBSERVACOES"))
+            Assert.True(arvore.Contains("arvore: item " & Observacao & " SEM CEBOLA") AndAlso log.Contains("arvore: envia"), log)
+        Finally
+            Configuracoes.Config.Config_Cartao_Pre_Pago = prePago
+            File.Delete(rf)
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Observações] WHERE [Código Observação] = " & Observacao)
+        End Try
+    End Sub
+
+    ' J-028-11 and J-028-12: a waiter signed in on a terminal shows in the grid of connected
+    ' terminals (Timer2's refresh) and his order in the list of orders, as Timer1's tick adds it
+    ' (which then checks the licence again: not run here); "Desconectar", confirmed, signs all
+    ' waiters out and empties the grid
+    <Fact>
+    Public Sub GradesEDesconectarAtendentes()
+        Dim comCls = Inicia()
+        comCls.ComPrint = False
+        Dim cripto As New ClasseSegurancaInterna
+        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & cripto.CriptografaMisterChef("4660", True) & "' WHERE [Código Funcionário] = 1")
+        Ambiente.Consulta("DELETE FROM [Coletores]")
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+                          "VALUES (" & Produto & ", 'CHOPP RF', 9.5, 1, 0, 'F', 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+        Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'LANÇAMENTO'")
+        Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Incluir], [Visualizar]) VALUES (1, 1, 'PDV', 'LANÇAMENTO', 1, 1)")
+        Dim tela = NovaTela()
+        Try
+            Dim tipo = tela.GetType()
+            tipo.GetMethod("PreparaDataset", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, Nothing)
+            Terminal_("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2")
+            Assert.True(CBool(Campo("AdicionarLista").GetValue(Nothing)))
+            tipo.GetMethod("AdicionaItemLista", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, {"ColetorAdiciona", "SetorAdiciona", "MesaCartaoAdiciona", "OperacaoAdiciona", "AtendenteAdiciona", "ItensAdiciona"}.Select(Function(n) CStr(Campo(n).GetValue(Nothing))).ToArray())
+            Dim pedidos = Membro(tela, "GridView1")
+            Assert.Equal(1, CInt(pedidos.DataRowCount))
+            Assert.Equal(CDec(Mesa), CDec(pedidos.GetRowCellValue(0, "Mesa")))
+            tipo.GetMethod("Timer2_Tick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, {Nothing, EventArgs.Empty})
+            Dim terminais = Membro(tela, "GridView2")
+            Assert.Equal(1, CInt(terminais.DataRowCount))
+            Assert.Equal(CStr(Terminal), CStr(terminais.GetRowCellValue(0, "Terminal")))
+            Assert.Equal("ADMINISTRADOR", CStr(terminais.GetRowCellValue(0, "Nome Atendente")))
+            Botao(tela, "BtAtendentes")
+            Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Coletores]").Rows.Count)
+            Assert.Equal(0, CInt(Membro(tela, "GridView2").DataRowCount))
+        Finally
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Coletores]")
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+            Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'LANÇAMENTO'")
+        End Try
+    End Sub
+
+    ' the window as its constructor builds it (the constructor itself stops at the licence check)
+    Private Shared Function NovaTela() As Windows.Forms.Form
+        Dim tela = CType(FormatterServices.GetUninitializedObject(Assembly.Load("X64").GetType("X64.FrmPrincipal")), Windows.Forms.Form)
+        GetType(Windows.Forms.Form).GetConstructor(Type.EmptyTypes).Invoke(tela, Nothing)
+        tela.GetType().GetMethod("InitializeComponent", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, Nothing)
+        Return tela
+    End Function
+
+    Private Shared Function Membro(ByVal tela As Windows.Forms.Form, ByVal nome As String) As Object
+        Return tela.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(tela)
+    End Function
+
+    ' clicks a button of the window, answering Yes or OK to its questions; returns what went to the hub
+    Private Shared Function Botao(ByVal tela As Windows.Forms.Form, ByVal nome As String) As String
+        Dim log = Path.Combine(Ambiente.Pasta, "RioCom.log")
+        File.Delete(log)
+        Dim relogio As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler relogio.Tick, Sub()
+                                     For Each caixa In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                         caixa.Controls.OfType(Of Windows.Forms.Button)().First(Function(b) b.Text.Replace("&", "") = "Yes" OrElse b.Text.Replace("&", "") = "OK").PerformClick()
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Try
+            GetType(Windows.Forms.Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Membro(tela, nome), {EventArgs.Empty})
+        Finally
+            relogio.Dispose()
+        End Try
+        Return If(File.Exists(log), File.ReadAllText(log), "")
+    End Function
 End Class
