@@ -374,7 +374,7 @@ Public Class FidelidadeTests
     ' J-054-66: a sale's points sent to Fidelidade Web (15 for 30,00), then Imprimir Saldo
     ' Fidelidade at the table screen: the consumer identified by CPF and the balance the service
     ' keeps for him shown
-    <Fact(Skip:="in the whole TalraRel.Tests run on a fresh database the table screen's balance call failed to reach the test's service (Falha de comunicação com o Fidelidade Web) and left Frm_Balcao_Touch_Evita_Erro open; passes with its own class")>
+    <Fact>
     Public Sub FidelidadeWebPontosEnviadosESaldoMostrado()
         Dim servico = Global.FidelidadeWeb.Servico.Iniciar("http://127.0.0.1:" & Porta & "/", Token, pasta)
         Try
