@@ -4916,7 +4916,7 @@ CREATE TABLE [OlhoNoImpostoDownload] (
 )
 GO
 CREATE TABLE [OlhoNoImpostoNova] (
-[ImportadosFederal] bit NULL DEFAULT 0,
+[ImportadosFederal] varchar(100) NULL,
 [NacionalFederal] varchar(100) NULL,
 [CODIGO] int NULL,
 [EX] bit NULL DEFAULT 0,
@@ -4924,7 +4924,8 @@ CREATE TABLE [OlhoNoImpostoNova] (
 [Estadual] varchar(100) NULL,
 [Municipal] varchar(100) NULL,
 [Chave] varchar(255) NULL,
-[Fonte] varchar(100) NULL
+[Fonte] varchar(100) NULL,
+[Versao] varchar(100) NULL
 )
 GO
 CREATE TABLE [Operacao Central de Entrega] (

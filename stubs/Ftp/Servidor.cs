@@ -1,14 +1,22 @@
-// Stands in for the fan club's FTP server (the Sócio Torcedor integration host): an FTP server on
-// 127.0.0.1 (FubarDev.FtpServer) whose root folder holds OUT (member and product lists for the
-// stores) and IN (the stores' sales files). It signs in the one user and password it is started with.
-// Use: mono Ftp.exe <root folder> <port> <user> <password>
+// Stands in for the FTP servers the suite reaches, on 127.0.0.1 (FubarDev.FtpServer): the fan club's
+// (the Sócio Torcedor integration host), whose root folder holds OUT (member and product lists for
+// the stores) and IN (the stores' sales files), and the vendor's sites www.vendor.example and
+// www.fornecedor.example (the hosts file names this machine for them), whose folder site/ beside
+// this file holds the De Olho no Imposto tables (OlhoNoImposto/<version>/Scripts) and the blank
+// product sheet (database/96700001/MisterChef). Each user it is started with signs in with its own
+// password to a root folder of its own.
+// Use: mono Ftp.exe <root folder> <port> <user> <password> [<user> <password> <root folder>]...
 using System;
+using System.Collections.Generic;
 using System.IO;
+using System.Linq;
 using System.Security.Claims;
 using System.Threading;
 using System.Threading.Tasks;
 using FubarDev.FtpServer;
 using FubarDev.FtpServer.AccountManagement;
+using FubarDev.FtpServer.AccountManagement.Directories;
+using FubarDev.FtpServer.FileSystem;
 using FubarDev.FtpServer.FileSystem.DotNet;
 using Microsoft.Extensions.DependencyInjection;
 
@@ -18,35 +26,51 @@ namespace Ftp
     {
         public static void Main(string[] args)
         {
-            Iniciar(args[0], int.Parse(args[1]), args[2], args[3]);
+            Iniciar(args[0], int.Parse(args[1]), args[2], args[3], args.Skip(4).ToArray());
             Thread.Sleep(Timeout.Infinite);
         }
 
-        public static IFtpServerHost Iniciar(string raiz, int porta, string usuario, string senha)
+        // outras: more users, each as user, password, root folder
+        public static IFtpServerHost Iniciar(string raiz, int porta, string usuario, string senha, params string[] outras)
         {
             Directory.CreateDirectory(Path.Combine(raiz, "OUT"));
             Directory.CreateDirectory(Path.Combine(raiz, "IN"));
+            Usuarios usuarios = new Usuarios();
+            usuarios.Adiciona(usuario, senha, raiz);
+            for (int i = 0; i + 2 < outras.Length; i += 3)
+                usuarios.Adiciona(outras[i], outras[i + 1], outras[i + 2]);
             ServiceCollection servicos = new ServiceCollection();
-            servicos.Configure<DotNetFileSystemOptions>(o => o.RootPath = raiz);
+            servicos.Configure<DotNetFileSystemOptions>(o => o.RootPath = Path.GetPathRoot(Path.GetFullPath(raiz)));
             servicos.Configure<FtpServerOptions>(o => { o.ServerAddress = "127.0.0.1"; o.Port = porta; });
             servicos.AddFtpServer(b => b.UseDotNetFileSystem());
-            servicos.AddSingleton<IMembershipProvider>(new Usuario(usuario, senha));
+            servicos.AddSingleton<IMembershipProvider>(usuarios);
+            servicos.AddSingleton<IAccountDirectoryQuery>(usuarios);
             IFtpServerHost host = servicos.BuildServiceProvider().GetRequiredService<IFtpServerHost>();
             host.StartAsync(CancellationToken.None).Wait();
             return host;
         }
 
-        private class Usuario : IMembershipProvider
+        private class Usuarios : IMembershipProvider, IAccountDirectoryQuery
         {
-            private readonly string nome, senha;
-            public Usuario(string nome, string senha) { this.nome = nome; this.senha = senha; }
+            private readonly Dictionary<string, KeyValuePair<string, string>> contas = new Dictionary<string, KeyValuePair<string, string>>();
+
+            public void Adiciona(string nome, string senha, string raiz)
+            {
+                contas[nome] = new KeyValuePair<string, string>(senha, Path.GetFullPath(raiz));
+            }
 
             public Task<MemberValidationResult> ValidateUserAsync(string username, string password)
             {
-                if (username != nome || password != senha)
+                if (!contas.TryGetValue(username, out var conta) || password != conta.Key)
                     return Task.FromResult(new MemberValidationResult(MemberValidationStatus.InvalidLogin));
                 ClaimsPrincipal usuario = new ClaimsPrincipal(new ClaimsIdentity(new[] { new Claim(ClaimTypes.Name, username) }, "ftp"));
                 return Task.FromResult(new MemberValidationResult(MemberValidationStatus.AuthenticatedUser, usuario));
+            }
+
+            // the user's own root folder
+            public IAccountDirectories GetDirectories(IAccountInformation conta)
+            {
+                return new GenericAccountDirectories(contas[conta.User.Name].Value, null);
             }
         }
     }
