@@ -84,17 +84,33 @@ Public Class Fiscal3Tests
         Return textos
     End Function
 
-    ' J-054-107: Manutenção > Atualizar Lei De Olho No Imposto asks the vendor's FTP site for the
-    ' table's versions; here the site is not reachable: the screen says why and closes, and the
-    ' table is left as it was
+    ' J-054-107: Manutenção > Atualizar Lei De Olho No Imposto finds on the vendor's FTP site
+    ' (www.vendor.example, its stand-in on this machine) a version newer than the table's, downloads
+    ' the script of the store's state and runs it: [OlhoNoImpostoNova] holds its rows and version;
+    ' run again, the screen says the rates are up to date
     <Fact>
-    Public Sub OlhoNoImpostoSemSiteDizPorque()
-        Dim antes = Ambiente.Consulta("SELECT COUNT(*) FROM [OlhoNoImpostoNova]").Rows(0)(0)
-        Dim textos = Mensagens(Sub() FuncoesDados.TelaAtualizaLeiOlhoNoImposto())
-        Assert.Single(textos)
-        Assert.Contains("could not be resolved", textos(0))
-        Assert.Equal(antes, Ambiente.Consulta("SELECT COUNT(*) FROM [OlhoNoImpostoNova]").Rows(0)(0))
-        Assert.Empty(Application.OpenForms.OfType(Of FRM_Importacao_OlhoNoImposto)())
+    Public Sub OlhoNoImpostoAtualizadoDoSite()
+        Ambiente.Consulta("INSERT INTO [OlhoNoImpostoNova] ([CODIGO], [EX], [NacionalFederal], [Estadual], [Municipal], [VigenciaFim], [Versao]) VALUES (21069090, 0, '10.00', '12.00', '0.00', '31/12/2016', '16.2.A')")
+        ' the folder the script is downloaded to, as the install leaves it
+        Directory.CreateDirectory(Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Dados"))
+        Dim site = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/Ftp/site")
+        ' started and stopped off this thread, whose WinForms context the server's tasks would wait on
+        Dim ftp = Task.Run(Function() Global.Ftp.Servidor.Iniciar(Path.Combine(Ambiente.Pasta, "ftp107"), 21, "loja", "loja", "FTP_USER", "FTP_PASSWORD", site)).Result
+        Dim primeira, segunda As List(Of String)
+        Dim tabela As DataTable
+        Try
+            primeira = Mensagens(Sub() FuncoesDados.TelaAtualizaLeiOlhoNoImposto())
+            tabela = Ambiente.Consulta("SELECT [CODIGO], [NacionalFederal], [Versao] FROM [OlhoNoImpostoNova] ORDER BY [CODIGO]")
+            segunda = Mensagens(Sub() FuncoesDados.TelaAtualizaLeiOlhoNoImposto())
+        Finally
+            Task.Run(Sub() ftp.StopAsync(Threading.CancellationToken.None).Wait()).Wait()
+            Ambiente.Consulta("DELETE FROM [OlhoNoImpostoNova]")
+        End Try
+        Assert.True(primeira.Count = 0, String.Join(" / ", primeira))
+        Assert.Equal({19059090, 21069090, 22021000, 22030000}, tabela.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("CODIGO"))))
+        Assert.Equal("13.45", tabela.Rows(1)("NacionalFederal"))
+        Assert.All(tabela.Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal("17.1.A", r("Versao")))
+        Assert.Equal({"Alíquotas de impostos atualizados, validade até 31/12/2026. Realizar atualização após esta data."}, segunda)
     End Sub
 
     ' J-054-96: TEF ADM of a sales screen with a DLL TEF (SiTef) chosen in the settings, as the
