@@ -6167,7 +6167,7 @@ CREATE TABLE [Relacionamento Financeiro] (
 )
 GO
 CREATE TABLE [Retorno TEF] (
-[Codigo] float NULL,
+[Codigo] varchar(20) NULL,
 [Conteudo] text NULL
 )
 GO
@@ -15391,10 +15391,15 @@ AS
 DELETE FROM [Retorno TEF]
 GO
 CREATE PROCEDURE [RetornoTEF_Insert]
-@Codigo float = NULL,
+@Codigo varchar(20) = NULL,
 @Conteudo text = NULL
 AS
 INSERT INTO [Retorno TEF] ([Codigo], [Conteudo]) VALUES (@Codigo, @Conteudo)
+GO
+CREATE PROCEDURE [RetornoTEF_Select]
+@Codigo varchar(20) = NULL
+AS
+SELECT [Conteudo] FROM [Retorno TEF] WHERE [Codigo] = @Codigo
 GO
 CREATE PROCEDURE [Sangrias_Local_Insert]
 @OperacaoData datetime = NULL,
