@@ -496,7 +496,22 @@ Finallysucess:
                     End If
                 ElseIf Config.MODO_SISTEMA = ModoSistema.NFCe Or Config.MODO_SISTEMA = ModoSistema.Hibrido And Config.Licenca_NFCe Then
                     ' NFC-e: the note goes out through FiscalManager (m_NFCe), as the delivery
-                    ' screen's EmitirNFCe sends it; its number is the sale's COO.
+                    ' screen's EmitirNFCe sends it; its number is the sale's COO. A card through TEF
+                    ' is charged first (PagamentoTEFNFCe), its slip printed on the till's printer
+                    ' once the note is authorised and the transaction then confirmed, as the
+                    ' delivery screen does; a refused note undoes it.
+                    Dim resultadoTEF As ResultadoTransacaoTEF = Nothing
+                    If C_dblCampo(txtCartao.Text) <> 0 And TipoOperacaoTEF = "CARTAO" And Licenca_TEF And TipoTEF <> "" Then
+                        resultadoTEF = PagamentoTEFNFCe(TipoOperacaoTEF, txtCartao.Text, txtTotal.Text)
+                        If resultadoTEF Is Nothing OrElse Not resultadoTEF.Sucesso Then
+                            FinallyPagamento = False
+                            Exit Function
+                        End If
+                        lblAprovacaoTEF.Text = resultadoTEF.MensagemOperador
+                        lblAprovacaoTEF.Visible = True
+                        EncerrouECFOK = True
+                        ImprimeuCupom = True
+                    End If
                     Dim EmissaoNFCe As New EmissaoNFCe
                     EmissaoNFCe.GuidNFCe = Guid.NewGuid.ToString
                     EmissaoNFCe.ValorDinheiro = txtDinheiro.Text
@@ -514,11 +529,16 @@ Finallysucess:
                     Dim retEmissaoNFCe = m_NFCe.EmitirNFCe(EmissaoNFCe, True)
                     If retEmissaoNFCe.DadosSefaz.Sucesso = False Then
                         MessageBox.Show(retEmissaoNFCe.DadosSefaz.MensagemErro, ComCLS.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        If resultadoTEF IsNot Nothing Then TEFFactory.GetInstance().AnularTransacaoPendente()
                         FinallyPagamento = False
                         Exit Function
                     End If
                     GuidNFCe = EmissaoNFCe.GuidNFCe
                     arzCOOUsado = retEmissaoNFCe.NumeroNota.ToString
+                    If resultadoTEF IsNot Nothing Then
+                        ComCLS.ComprovanteTEFNaoFiscalImprime(Config.ConexaoDadosLocal, "CAIXA", "C:\ms\misterchefnet\misterchefnet.ini", resultadoTEF, retEmissaoNFCe.NumeroNota, retEmissaoNFCe.NumeroSerie, 1, False)
+                        TEFFactory.GetInstance().ConcluirTransacaoPendente()
+                    End If
                     GoTo Finallycompachados
                 ElseIf ComCLS.UsandoECF = True Then
                     Dim ValorASubtrair As Decimal = 0

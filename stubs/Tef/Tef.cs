@@ -277,10 +277,18 @@ namespace Tef
             return new List<string> { "000-000 = " + operacao, "001-000 = " + id, "009-000 = " + situacao };
         }
 
+        /// <summary>The slip's two copies (customer's, then the establishment's) as 029 lines, their count
+        /// in 028-000 and in 028-001 the line where the establishment's copy begins.</summary>
         static void Comprovante(List<string> resposta, List<string> linhas)
         {
-            resposta.Add("028-000 = " + linhas.Count);
-            for (int i = 0; i < linhas.Count; i++) resposta.Add("029-" + (i + 1).ToString("000") + " = \"" + linhas[i] + "\"");
+            var vias = new List<string> { "VIA CLIENTE" };
+            vias.AddRange(linhas);
+            int corte = vias.Count;
+            vias.Add("VIA ESTABELECIMENTO");
+            vias.AddRange(linhas);
+            resposta.Add("028-000 = " + vias.Count);
+            resposta.Add("028-001 = " + corte);
+            for (int i = 0; i < vias.Count; i++) resposta.Add("029-" + (i + 1).ToString("000") + " = \"" + vias[i] + "\"");
         }
 
         static string Valor(long centavos)

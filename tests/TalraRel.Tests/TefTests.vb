@@ -1,0 +1,153 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' Card payments through TEF at the till in PDV mode with NFC-e, against the TEF manager's
+''' stand-in (stubs/Tef) on the exchange folder of the default [TEF Padrao] settings (PayGo,
+''' C:\TEF_DIAL\), started and stopped here. The counter sale is NFCeBalcaoTests' (its products, store
+''' and note numbers, on its till), with TEF in the licence as a passed check leaves it.
+''' </summary>
+Public Class TefTests
+    Implements IDisposable
+
+    Private Const Caixa As String = "128"
+    Private Const Raiz As String = "C:/TEF_DIAL"
+    Private Const Cartao As Integer = 991
+
+    Private ReadOnly balcao As New NFCeBalcaoTests()
+    Private ReadOnly gerenciador As Tef.GerenciadorTef
+
+    Public Sub New()
+        If Directory.Exists(Raiz) Then Directory.Delete(Raiz, True)
+        gerenciador = New Tef.GerenciadorTef(Raiz)
+        Licenca_TEF = True
+        ' the credit card as the cards' register keeps it (30 days, no fee)
+        Ambiente.Consulta("DELETE FROM [Cartões Crédito] WHERE [Código Cartão] = " & Cartao & "; INSERT INTO [Cartões Crédito] ([Código Cartão], [Nome Cartão], [Loja], [Tipo Cartão], [No Dias], [Desconto], [Fechar Data Caixa]) VALUES (" & Cartao & ", 'CREDITO TEF', 1, 'CRÉDITO', 30, 0, 0)")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        gerenciador.Dispose()
+        Licenca_TEF = False
+        Ambiente.Consulta("DELETE FROM [Cartões Crédito] WHERE [Código Cartão] = " & Cartao)
+        FuncoesDados.CartoesCredito = New List(Of CartaoCredito)
+        balcao.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Sells both products at the counter and, on the payment screen, pays the 11,50 with a credit
+    ''' card (as the card chooser leaves it) through the screen's TEF item (Click_TEF_Padrao); the
+    ''' consumer screen takes the default consumer. Returns the boxes shown.
+    ''' </summary>
+    Private Shared Function VendeNoCartao() As List(Of String)
+        ComCLS.FrmVenda = "Balcão"
+        Dim pago As Integer
+        Dim relogio As New Timer With {.Interval = 50}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
+                                         If TypeOf f Is FRM_Pagamento AndAlso CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(f)) Then
+                                             pago += 1
+                                             If pago = 1 Then
+                                                 CType(Membro(f, "txtCartao"), Control).Text = "11,50"
+                                                 FuncoesDados.CartoesCredito = New List(Of CartaoCredito) From {New CartaoCredito With {.CartaoCod = CStr(Cartao), .CartaoNome = "CREDITO TEF", .CartaoValor = "11,50", .Credito = "CRÉDITO"}}
+                                                 ' as Enter on the card field leaves the chosen card (Enter_Cartao)
+                                                 CType(f, FRM_Pagamento).EscolheuCartao = True
+                                                 CType(f, FRM_Pagamento).QuantosF2 = 1
+                                                 Application.DoEvents()
+                                                 f.BeginInvoke(New Action(Sub() f.GetType().GetMethod("Click_TEF_Padrao", Flags).Invoke(f, Nothing)))
+                                             ElseIf pago > 400 Then
+                                                 f.GetType().GetField("AllowClose", Flags).SetValue(f, True)
+                                                 f.Close()
+                                             End If
+                                         ElseIf TypeOf f Is FRM_Cadastro_Cliente_ECFNFD Then
+                                             CType(Membro(f, "btnMenu_Consumidor_Padrao"), DevExpress.XtraBars.BarItem).PerformClick()
+                                         End If
+                                     Next
+                                 End Sub
+        Using New FiscalManager.FiscalManager("C:/NFCE/NEW", "http://localhost:9010/", New Sefaz.NotasSefaz("Sefaz"))
+            Return Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
+                Sub(t)
+                    Dim digita = Sub(texto As String)
+                                     If texto IsNot Nothing Then CType(Membro(t, "txtInputDado"), Control).Text = texto
+                                     If texto <> "" AndAlso CType(Membro(t, "lblOperacoes"), Control).Text = "Código" Then t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
+                                     t.AnalisaEnter(False)
+                                     Application.DoEvents()
+                                 End Sub
+                    Config.CaixaNumero = Caixa
+                    Try
+                        For Each p In {992831, 992832}
+                            digita(CStr(p))
+                            digita(Nothing)
+                        Next
+                        relogio.Start()
+                        digita("")
+                    Finally
+                        relogio.Dispose()
+                        t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                    End Try
+                End Sub)
+        End Using
+    End Function
+
+    ' J-054-51 (its card part) with J-012-21: the counter sale of 11,50 paid by credit card through
+    ' TEF is approved by the manager for the amount, its note authorised, the slip naming the
+    ' manager's NSU goes to the till's printer (the CAIXA spool), the transaction is confirmed at the
+    ' manager and the sale ends paid by card
+    <Fact>
+    Public Sub BalcaoPagoNoCartaoPeloTef()
+        Tela.Pdv(Caixa)
+        Dim certificado = "LOJA TEF " & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+        CertificadoDeTeste.PoeNaLoja(certificado)
+        Dim mensagens As List(Of String)
+        Dim antes = If(Directory.Exists("C:/Ms/Spool"), Directory.GetFiles("C:/Ms/Spool"), {})
+        Try
+            Ambiente.Consulta("UPDATE [Lojas] SET [NOMECERTIFICADO] = 'CN=" & certificado & "' WHERE [Código Loja] = 1")
+            mensagens = VendeNoCartao()
+        Finally
+            CertificadoDeTeste.Remove("CN=" & certificado)
+        End Try
+        Dim diag = String.Join(" / ", mensagens)
+        Dim transacao = Assert.Single(gerenciador.Transacoes())
+        Assert.Equal("CRT", transacao.Operacao)
+        Assert.Equal(1150L, transacao.Centavos)
+        Assert.True(transacao.Situacao = "CONFIRMADA", transacao.Situacao & ": " & diag)
+        ' the slip on the till's printer names the manager's NSU and amount
+        Dim comprovantes = Directory.GetFiles("C:/Ms/Spool").Except(antes).Select(Function(a) File.ReadAllText(a)).Where(Function(x) x.Contains("COMPROVANTE NAO FISCAL")).ToList()
+        Assert.True(comprovantes.Any(Function(x) x.Contains("NSU " & transacao.Nsu) AndAlso x.Contains("11,50")), diag)
+        ' the sale left the open table and is paid by card in the register
+        Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [Movimentação] WHERE [Código Produto] IN (992831, 992832)").Rows.Count)
+        Dim cartao = Ambiente.Consulta("SELECT [Valor Total] FROM [Recebimentos] WHERE [Nº Caixa] = " & Caixa & " AND [Cartão] = 1")
+        Assert.Equal(11.5D, CDec(cartao.Rows(0)(0)))
+    End Sub
+
+    ' J-054-96: the cancellation of a card transaction the manager approved (the counter screen's TEF
+    ' cancellation with the values its dialog takes) is approved by the manager, but its slip goes
+    ' to the ECF only, whose check refuses here: the till undoes the cancellation at the manager
+    ' (NCN) and the sale's transaction stays confirmed
+    <Fact>
+    Public Sub CancelamentoTefSemImpressaoNoEcfDesfeito()
+        Tela.Pdv(Caixa)
+        Dim tef = TEFFactory.GetInstance()
+        Dim venda = tef.EfetuarPagamento(New TransacaoTEF With {.NumeroCupom = "6", .Operacao = "CRÉDITO", .ValorOperacao = 11.5D, .ValorConta = 11.5D})
+        Assert.True(venda IsNot Nothing AndAlso venda.Sucesso)
+        Assert.True(tef.ConcluirTransacaoPendente())
+        Dim original = Assert.Single(gerenciador.Transacoes())
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
+            Sub(t)
+                FuncoesDados.Cancela_Cupom_COO = "6"
+                FuncoesDados.Cancela_Cupom_Valor = "11,50"
+                FuncoesDados.Cancela_Cupom_ADM = "REDE TEF LOCAL"
+                FuncoesDados.Cancela_Cupom_NSU = original.Nsu
+                FuncoesDados.Cancela_Cupom_Data = original.Data
+                FuncoesDados.Cancela_Cupom_Hora = original.Hora
+                t.VerificaTEFCancelamento("GPDiscado")
+                t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+            End Sub)
+        Dim transacoes = gerenciador.Transacoes()
+        Assert.Equal(2, transacoes.Count)
+        Assert.Equal("CNC", transacoes(1).Operacao)
+        Assert.True(transacoes(1).Situacao = "DESFEITA", transacoes(1).Situacao & ": " & String.Join(" / ", mensagens))
+        Assert.Equal("CONFIRMADA", transacoes(0).Situacao)
+    End Sub
+
+End Class
