@@ -192,7 +192,7 @@ namespace Tef
         {
             string nsu = Campo(pedido, "012-000") ?? "";
             var lista = Transacoes();
-            var original = lista.FirstOrDefault(x => x.Operacao != "CNC" && Numero(x.Nsu) == Numero(nsu) && (x.Situacao == "CONFIRMADA" || x.Situacao == "PENDENTE"));
+            var original = lista.FirstOrDefault(x => (x.Operacao == "CRT" || x.Operacao == "CHQ") && Numero(x.Nsu) == Numero(nsu) && (x.Situacao == "CONFIRMADA" || x.Situacao == "PENDENTE"));
             if (original == null) return Negada("CNC", id, "TRANSACAO ORIGINAL NAO ENCONTRADA NSU " + nsu);
             var agora = DateTime.Now;
             var t = new Transacao
@@ -228,11 +228,25 @@ namespace Tef
             return r;
         }
 
-        /// <summary>The administrative menu's operation: the day's transactions report.</summary>
+        /// <summary>The administrative menu's operation: the day's transactions report, numbered
+        /// (012-000) and kept pending like any operation until the till confirms or undoes it.</summary>
         List<string> Administrativa(string id)
         {
-            var hoje = DateTime.Now.ToString("ddMMyyyy");
-            var doDia = Transacoes().Where(x => x.Data == hoje).ToList();
+            var lista = Transacoes();
+            var agora = DateTime.Now;
+            var t = new Transacao
+            {
+                Nsu = (lista.Count + 1).ToString("000000"),
+                Operacao = "ADM",
+                Autorizacao = "",
+                Data = agora.ToString("ddMMyyyy"),
+                Hora = agora.ToString("HHmmss"),
+                Situacao = "PENDENTE"
+            };
+            var hoje = t.Data;
+            var doDia = lista.Where(x => x.Data == hoje && x.Operacao != "ADM").ToList();
+            lista.Add(t);
+            Guardar(lista);
             var linhas = new List<string> { Rede, "RELATORIO DE TRANSACOES " + DateTime.Now.ToString("dd/MM/yyyy") };
             linhas.AddRange(doDia.Select(x => x.Operacao + " NSU " + x.Nsu + " R$ " + Valor(x.Centavos) + " " + x.Situacao));
             long total = doDia.Where(x => x.Operacao != "CNC" && x.Situacao == "CONFIRMADA").Sum(x => x.Centavos)
@@ -241,6 +255,7 @@ namespace Tef
             var r = Cabecalho("ADM", id, "0");
             r.Add("010-000 = " + Rede);
             r.Add("011-000 = 0");
+            r.Add("012-000 = " + t.Nsu);
             Comprovante(r, linhas);
             r.Add("030-000 = OPERACAO ADMINISTRATIVA CONCLUIDA");
             r.Add("999-999 = 0");

@@ -150,4 +150,39 @@ Public Class TefTests
         Assert.Equal("CONFIRMADA", transacoes(0).Situacao)
     End Sub
 
+    ' J-054-96 (TEF ADM): at an ECF till (PDV without NFC-e, a Bematech ECF), the counter's TEF ADM
+    ' menu item sends the manager's administrative request; the numbered report's slip is printed
+    ' on the ECF as a management report and the operation confirmed at the manager
+    <Fact>
+    Public Sub TefAdmDoBalcaoImpressoNoEcfEConfirmado()
+        Tela.Pdv(Caixa)
+        Dim sat = Config.Licenca_SAT, modelo = Config.Config_Perifericos_Modelo_ECF
+        Config.Licenca_NFCe = False
+        Config.Licenca_SAT = False
+        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
+        Config.Config_Perifericos_Modelo_ECF = "BEMATECH MP4200"
+        ComCLS.UsandoECF = True
+        Dim antes = If(File.Exists("BemaFI32.txt"), File.ReadAllText("BemaFI32.txt"), "")
+        Dim mensagens As List(Of String)
+        Try
+            mensagens = Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
+                Sub(t)
+                    Try
+                        Tela.Clica(t, "btnMenuTEFADMGP")
+                    Finally
+                        t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                    End Try
+                End Sub)
+        Finally
+            ComCLS.UsandoECF = False
+            Config.Config_Perifericos_Modelo_ECF = modelo
+            Config.Licenca_SAT = sat
+        End Try
+        Dim diag = String.Join(" / ", mensagens)
+        Dim adm = Assert.Single(gerenciador.Transacoes())
+        Assert.Equal("ADM", adm.Operacao)
+        Assert.True(adm.Situacao = "CONFIRMADA", adm.Situacao & ": " & diag)
+        Assert.Contains("RELATORIO DE TRANSACOES", If(File.Exists("BemaFI32.txt"), File.ReadAllText("BemaFI32.txt"), "").Substring(antes.Length))
+    End Sub
+
 End Class
