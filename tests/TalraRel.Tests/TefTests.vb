@@ -152,7 +152,8 @@ Public Class TefTests
 
     ' J-054-96 (TEF ADM): at an ECF till (PDV without NFC-e, a Bematech ECF), the counter's TEF ADM
     ' menu item sends the manager's administrative request; the numbered report's slip is printed
-    ' on the ECF as a management report and the operation confirmed at the manager
+    ' on the ECF as a management report and the operation confirmed at the manager (with NFC-e the
+    ' item is off; function 29 prints on the ECF only, so a till without one undoes the report)
     <Fact>
     Public Sub TefAdmDoBalcaoImpressoNoEcfEConfirmado()
         Tela.Pdv(Caixa)
@@ -183,6 +184,43 @@ Public Class TefTests
         Assert.Equal("ADM", adm.Operacao)
         Assert.True(adm.Situacao = "CONFIRMADA", adm.Situacao & ": " & diag)
         Assert.Contains("RELATORIO DE TRANSACOES", If(File.Exists("BemaFI32.txt"), File.ReadAllText("BemaFI32.txt"), "").Substring(antes.Length))
+    End Sub
+
+    ' J-054-96 (pending TEF check): a card sale approved at the manager whose confirmation never
+    ' came (the till died after the answer: the answer still in resp and in [Retorno TEF]) is found
+    ' by the ECF till's start (the selector's ECF check, UsarTEF.Verifica_Pendencias with the
+    ' manager's program in its folder), undone at the manager (NCN) and the operator told so
+    <Fact>
+    Public Sub PendenciaTefDesfeitaNaAbertura()
+        Tela.Pdv(Caixa)
+        Dim sat = Config.Licenca_SAT
+        Config.Licenca_NFCe = False
+        Config.Licenca_SAT = False
+        Assert.True(Config.DefineModoSistema({"MisterChefNet.exe", "PDV"}))
+        ComCLS.FrmVenda = "Balcão"
+        File.Copy(GetType(Tef.GerenciadorTef).Assembly.Location, Raiz & "/tef_dial.exe", True)
+        Dim venda = TEFFactory.GetInstance().EfetuarPagamento(New TransacaoTEF With {.NumeroCupom = "6", .Operacao = "CRÉDITO", .ValorOperacao = 11.5D, .ValorConta = 11.5D})
+        Assert.True(venda IsNot Nothing AndAlso venda.Sucesso)
+        Dim textos As New List(Of String)
+        Dim caixas As New Timer With {.Interval = 150}
+        AddHandler caixas.Tick, Sub()
+                                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                        textos.Add(CStr(Membro(f, "msgbox_text")))
+                                        CType(Membro(f, "buttons"), Button())(0).PerformClick()
+                                    Next
+                                End Sub
+        caixas.Start()
+        Try
+            Using seletor As New FRM_Seletor_Tela_Vendas
+                GetType(FRM_Seletor_Tela_Vendas).GetMethod("frmECF", Flags).Invoke(seletor, Nothing)
+            End Using
+        Finally
+            caixas.Dispose()
+            Config.Licenca_SAT = sat
+        End Try
+        Dim transacao = Assert.Single(gerenciador.Transacoes())
+        Assert.True(transacao.Situacao = "DESFEITA", transacao.Situacao & ": " & String.Join(" / ", textos))
+        Assert.Contains(textos, Function(m) m.StartsWith("Cancelada a Transação") AndAlso m.Contains(transacao.Nsu) AndAlso m.Contains("11,50"))
     End Sub
 
 End Class
