@@ -217,6 +217,10 @@ Public Class TefTests
         Finally
             caixas.Dispose()
             Config.Licenca_SAT = sat
+            ' the check's marks (its ECF is off here: emergency mode taken), as a till that has not checked
+            FuncoesDados.modoEmergencial = False
+            FuncoesDados.TelaChecouECF = False
+            FuncoesDados.ecf_TerminouChecagem = False
         End Try
         Dim transacao = Assert.Single(gerenciador.Transacoes())
         Assert.True(transacao.Situacao = "DESFEITA", transacao.Situacao & ": " & String.Join(" / ", textos))
