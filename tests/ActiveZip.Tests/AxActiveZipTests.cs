@@ -9,6 +9,7 @@ namespace ActiveZip.Tests
 {
     public class AxActiveZipTests
     {
+        // J-007-1: the zip control hosted on a form, its Status event raised for each file as a .NET event
         // The steps are those of the programs' ZipaArquivo / ZipExtrairArquivo, on a control placed
         // on a form as the designer code places it.
         [Fact]

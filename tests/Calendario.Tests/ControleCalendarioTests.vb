@@ -76,6 +76,7 @@ Public Class ControleCalendarioTests
         Next
     End Sub
 
+    ' J-011-1, J-011-2: the days' values shown, and the day clicked given to the host with its value
     <Fact>
     Public Sub J011_1_2_ValoresDeTresDiasNosSeusDiasComTotalEDiaEscolhido()
         Using f As New Form

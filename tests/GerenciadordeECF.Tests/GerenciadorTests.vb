@@ -46,6 +46,7 @@ Public Class GerenciadorTests
             Ambiente.Consulta("DELETE FROM [G-ECF Comandos] WHERE [Nsu] = 9044")
         End Try
     End Sub
+    ' J-012-16: the sale queued for the G-ECF by the library (GravaBancoGECF)
     ' J-044-1: a counter sale the till queues for the G-ECF manager (GravaBancoGECF, command 0001,
     ' its items from [Movimentação]) is what the manager's loop takes for this PC: the command, the
     ' payment and the item as GECF_BLL reads them before it prints

@@ -285,6 +285,7 @@ namespace PedidosOnline.Tests
             Assert.Contains(Directory.GetFiles("C:/Ms/Spool", "*.txt").Select(f => File.ReadAllText(f, System.Text.Encoding.Default)), t => t.Contains("SOLICITACAO DE GARCOM") && t.Contains("Mesa: 6804"));
         }
 
+        // J-012-27: user 9999's day master password checked by the library (RetornaMasterPassword)
         // J-062-2 with J-068-9: an employee signs in with the password kept for them, and user 9999
         // with the day's master password; a wrong password is refused
         [Fact]

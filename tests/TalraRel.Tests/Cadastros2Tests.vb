@@ -321,6 +321,7 @@ Public Class Cadastros2Tests
         Assert.Equal(CInt(linha.Rows(0)(1)), CInt(linha.Rows(0)(2)))
     End Sub
 
+    ' J-012-26: the loyalty offer's redemption (VerificaOfertaFidelidade)
     ' Produtos ▸ Fidelidade Web: an offer redeemed on a sale (a tenth off for 30 points) takes its
     ' percent of the sale's items less the combos' discount, and its points, as the sale screens ask
     <Fact>

@@ -27,6 +27,7 @@ Public Class FiscalTests
         Tela.Fim()
     End Sub
 
+    ' J-012-19: the numbers voided through the library's NotaFiscalNFCe.InutilizarNotasNFCe
     ' J-054-100: numbers 7 to 9 of NFC-e series 1 voided from the voiding screen (the touch
     ' counter's Caixa menu opener): FiscalManager (the stand-in on its default address and
     ' folder) answers SEFAZ's 102, the screen says so and the current number is moved past them
