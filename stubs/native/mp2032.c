@@ -46,18 +46,28 @@ int FechaPorta(void)
 
 /* tamanho counts characters, as the caller's string has them; the text comes as UTF-8 (Mono's
    marshalling), so a character may take several bytes, and a NUL inside it is sent as well. */
-int ComandoTX(const char *texto, int tamanho)
+/* A Declare's ByVal String is passed by reference, and Mono copies it back reading as many bytes
+   as the text has characters: past ASCII that cuts a character and Mono throws. Once sent, the text
+   is ended at its first such byte (the copy is dropped by the caller). */
+static int devolve(char *texto, int ret)
+{
+    for (char *c = texto; c && *c; c++)
+        if (*c & 0x80) { *c = 0; break; }
+    return ret;
+}
+
+int ComandoTX(char *texto, int tamanho)
 {
     int n = 0;
     if (!texto) return 0;
     for (int c = 0; c < tamanho || (tamanho <= 0 && texto[n]); c++)
         for (n++; (texto[n] & 0xC0) == 0x80; n++) ;
-    return grava(texto, n);
+    return devolve(texto, grava(texto, n));
 }
 
-int FormataTX(const char *texto, int letra, int italico, int sublinhado, int expandido, int negrito)
+int FormataTX(char *texto, int letra, int italico, int sublinhado, int expandido, int negrito)
 {
-    return grava(texto, texto ? (int)strlen(texto) : 0);
+    return devolve(texto, grava(texto, texto ? (int)strlen(texto) : 0));
 }
 
 int ConfiguraModeloImpressora(int modelo) { return 1; }
