@@ -96,6 +96,7 @@ Public Class CaixaTests
         Assert.Equal(40D, CDec(linhas.Rows(0)(0)))
     End Sub
 
+    ' J-012-6: the closing moves the register's tables from the till's database to the server's (TabelasMovimentoInsertALL)
     ' J-054-84: the closing records the register's closing, finalised, and closes its opening
     <Fact>
     Public Sub FechamentoGravaEFinaliza()
