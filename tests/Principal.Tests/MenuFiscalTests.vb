@@ -1,0 +1,75 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports MisterChefNetPrincipal
+Imports Xunit
+
+''' <summary>
+''' The items of the launcher's Menu Fiscal (036, on its Menu Fiscal button), which hand on to the
+''' PAF-ECF routines of 069.
+''' </summary>
+Public Class MenuFiscalTests
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    Public Sub New()
+        Ambiente.Prepara()
+    End Sub
+
+    ''' <summary>The menu as the launcher's Menu Fiscal button hands it the library and the menu's root is pressed.</summary>
+    Private Shared Function MenuFiscal(ByVal abertura As frmAbertura) As Object
+        Dim botao = CType(abertura.GetType().GetProperty("btnMenuFiscal", Flags).GetValue(abertura), MenuPAF.SimpleButtonMenuPAF)
+        abertura.GetType().GetMethod("btnMenuFiscal_Click", Flags).Invoke(abertura, {botao, EventArgs.Empty})
+        ' the settings the start loads once the licence check passed (the store of the INI)
+        Assert.True(botao.ComCLS.ConfiguracaoMrCHEF(True, False))
+        botao.ComCLS.UsandoECF = True
+        Dim menu = GetType(MenuPAF.SimpleButtonMenuPAF).GetField("objTaldaVia", Flags).GetValue(botao)
+        menu.GetType().GetMethod("cboMenuPaf_ItemPress", Flags).Invoke(menu, {Nothing, Nothing})
+        Return menu
+    End Function
+
+    ''' <summary>Clicks the item (its handler), answering each question with resposta; gives the messages' texts.</summary>
+    Private Shared Function Clica(ByVal menu As Object, ByVal item As String, ByVal resposta As String) As List(Of String)
+        Dim textos As New List(Of String)
+        Dim relogio As New Timer With {.Interval = 100}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                         textos.Add(String.Join("|", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
+                                         Dim botao = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = resposta)
+                                         If botao IsNot Nothing Then botao.PerformClick() Else f.Close()
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Try
+            menu.GetType().GetMethod(item, Flags).Invoke(menu, {Nothing, EventArgs.Empty})
+        Finally
+            relogio.Dispose()
+        End Try
+        Return textos
+    End Function
+
+    ' J-036-3: Tabela de Produtos, confirmed: the product table of the store is written to its file
+    ' with the seeded product, and signed (the EAD line), and the program says where
+    <Fact>
+    Public Sub TabelaDeProdutosEmArquivo()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 93603; " &
+                          "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Texto Fiscal], [Unidade], [Preço Venda], [Imposto], [Tributo], [IAT], [IPPT], [Não Exibir no Cardápio]) VALUES (93603, 1, 'TESTE MENU FISCAL', 'TESTE MENU FISCAL', 'UN', 7.5, 18, 'T', 'A', 'P', 0)")
+        File.Delete("C:/Ms/SelleRioNet/TabProd.txt")
+        ' the store's PAF-ECF key pair, as the program's installation leaves it
+        Dim chave = New Security.Cryptography.RSACryptoServiceProvider(1024).ExportParameters(True)
+        File.WriteAllText("C:/Ms/MisterChefNet/ChavePublicaPAF.txt", BitConverter.ToString(chave.Modulus).Replace("-", ""))
+        File.WriteAllText("C:/Ms/MisterChefNet/ChavePrivadaPAF.txt", BitConverter.ToString(chave.D).Replace("-", ""))
+        Dim abertura As New frmAbertura
+        Try
+            Dim mensagens = Clica(MenuFiscal(abertura), "btnMenuFiscalTabProd_itemClick", "Yes")
+            Assert.True(mensagens.Count = 2 AndAlso mensagens(1).Contains("TabProd.txt) foi gerado"), String.Join(" / ", mensagens))
+            Dim linhas = File.ReadAllLines("C:/Ms/SelleRioNet/TabProd.txt")
+            Assert.Contains(linhas, Function(l) l.StartsWith("P2") AndAlso l.Contains("TESTE MENU FISCAL"))
+            Assert.StartsWith("EAD", linhas.Last())
+        Finally
+            abertura.Dispose()
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 93603")
+        End Try
+    End Sub
+
+End Class
