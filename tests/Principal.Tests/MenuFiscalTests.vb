@@ -28,8 +28,9 @@ Public Class MenuFiscalTests
         Return menu
     End Function
 
-    ''' <summary>Clicks the item (its handler), answering each question with resposta; gives the messages' texts.</summary>
-    Private Shared Function Clica(ByVal menu As Object, ByVal item As String, ByVal resposta As String) As List(Of String)
+    ''' <summary>Clicks the item (its handler), answering each question with resposta and the period dialog with
+    ''' the day given; gives the messages' texts.</summary>
+    Private Shared Function Clica(ByVal menu As Object, ByVal item As String, ByVal resposta As String, Optional ByVal dia As String = "") As List(Of String)
         Dim textos As New List(Of String)
         Dim relogio As New Timer With {.Interval = 100}
         AddHandler relogio.Tick, Sub()
@@ -38,10 +39,16 @@ Public Class MenuFiscalTests
                                          Dim botao = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = resposta)
                                          If botao IsNot Nothing Then botao.PerformClick() Else f.Close()
                                      Next
+                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "FRM_Periodo").ToList()
+                                         Dim fim = CType(f.GetType().GetProperty("txtData2", Flags).GetValue(f), Control)
+                                         CType(f.GetType().GetProperty("txtData1", Flags).GetValue(f), Control).Text = dia
+                                         fim.Text = dia
+                                         f.GetType().GetMethod("txtData2_KeyDown", Flags).Invoke(f, {fim, New KeyEventArgs(Keys.Enter)})
+                                     Next
                                  End Sub
         relogio.Start()
         Try
-            menu.GetType().GetMethod(item, Flags).Invoke(menu, {Nothing, EventArgs.Empty})
+            menu.GetType().GetMethod(item, Flags, Nothing, {GetType(Object), GetType(EventArgs)}, Nothing).Invoke(menu, {Nothing, EventArgs.Empty})
         Finally
             relogio.Dispose()
         End Try
@@ -69,6 +76,27 @@ Public Class MenuFiscalTests
         Finally
             abertura.Dispose()
             Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 93603")
+        End Try
+    End Sub
+
+    ' J-036-7: Arquivo de DAV Emitidos, for a day: the DAVs whose quote was made that day are written
+    ' to their file, one a line (number, date, buyer, value), and the program says where
+    <Fact>
+    Public Sub DavEmitidosEmArquivo()
+        Dim dia = New Date(2026, 3, 6)
+        Ambiente.Consulta("DELETE FROM [DAV_EMITIDOS] WHERE [id_dav] IN (93607, 93608); DELETE FROM [ORCAMENTO] WHERE [ID_DAV] IN (93607, 93608); " &
+                          "INSERT INTO [DAV_EMITIDOS] ([id_dav], [NM_ADQUIRENTE]) VALUES (93607, 'TESTE DAV CLIENTE'), (93608, 'TESTE DAV OUTRO DIA'); " &
+                          "INSERT INTO [ORCAMENTO] ([Código Loja], [TOTAL], [ID_DAV], [DTCADASTRO]) VALUES (1, 42.5, 93607, '2026-03-06 10:30'), (1, 10, 93608, '2026-03-07 09:00')")
+        File.Delete("C:/Ms/SelleRioNet/DAVEmitidos.txt")
+        Dim abertura As New frmAbertura
+        Try
+            Dim mensagens = Clica(MenuFiscal(abertura), "btnMenuFiscalDAVEmitidosArquivo_itemClick", "OK", dia.ToShortDateString())
+            Assert.True(mensagens.Any(Function(m) m.Contains("DAVEmitidos.txt) foi gerado")), String.Join(" / ", mensagens))
+            Dim linhas = File.ReadAllLines("C:/Ms/SelleRioNet/DAVEmitidos.txt").Where(Function(l) l <> "" AndAlso Not l.StartsWith("EAD")).ToArray()
+            Assert.Equal({"0000093607 06/03/2026 TESTE DAV CLIENTE    42,50"}, linhas)
+        Finally
+            abertura.Dispose()
+            Ambiente.Consulta("DELETE FROM [DAV_EMITIDOS] WHERE [id_dav] IN (93607, 93608); DELETE FROM [ORCAMENTO] WHERE [ID_DAV] IN (93607, 93608)")
         End Try
     End Sub
 
