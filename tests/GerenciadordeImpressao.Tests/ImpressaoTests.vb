@@ -46,6 +46,7 @@ Public Class ImpressaoTests
         Assert.False(ImprimeArquivo(New AxIOLib.AxIO, cabecalho & vbCrLf & "TEXTO" & vbCrLf & "999"))
     End Sub
 
+    ' J-012-20 (its printing part): the extract's print job spooled by the library's CupomFiscalSAT.GerarArquivoImpressao
     ' J-046-2: the extract of a SAT sale, spooled by the till as CupomFiscalSAT writes it (the
     ' receipt printer's header and ***EXTRATO_VENDA with the authorised CF-e's XML), is printed from
     ' that XML on the receipt printer of the header (a Bematech on COM7: the MP2032 driver's file)
