@@ -39,9 +39,11 @@ static class Catalogo
         $"IF(c.is_nullable = 'YES', 1, 0) AS isnullable, 0 AS iscomputed, 0 AS cdefault FROM information_schema.columns c WHERE c.table_schema = {b})";
 
     static string Bancos(string campos) => $"(SELECT {campos} FROM information_schema.schemata s WHERE s.schema_name NOT IN {Ocultos})";
-    // a database's data and log files, which sp_detach_db writes in the stand-in's data folder; a backslash before the
-    // file name, where the suite splits a server's path (its Windows form), and which Mono's programs read as a slash
-    static string Arquivo(string fim) => $"CONCAT(@@datadir, '\\', s.schema_name, '{fim}')";
+    // a database's data and log files, which sp_detach_db writes in the stand-in's data folder, or where it was attached
+    // from (the database's comment); a backslash before the file name, where the suite splits a server's path (its
+    // Windows form), and which Mono's programs read as a slash
+    static string Arquivo(string fim) =>
+        $"IFNULL(NULLIF(SUBSTRING_INDEX(s.schema_comment, '|', {(fim == ".mdf" ? 1 : -1)}), ''), CONCAT(@@datadir, '\\', s.schema_name, '{fim}'))";
 
     /// <summary>The catalogue view a table name stands for, as a derived table, or null.</summary>
     public static string Tabela(SchemaObjectName n, Tradutor t)

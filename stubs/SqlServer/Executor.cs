@@ -725,7 +725,11 @@ class Executor : IDisposable
                         ?? args.Where(a => a.nome == "").ElementAtOrDefault(1).valor);
                     if (!File.Exists(arq.Replace('\\', '/')))
                         throw new ErroSql(5120, $"Unable to open the physical file \"{arq}\". Operating system error 2: \"2(The system cannot find the file specified.)\".");
-                    Exec("CREATE DATABASE " + Tradutor.Q(db));
+                    // as SQL Server, the database keeps its files where they were attached from (their real path, the
+                    // comment of the database), so sp_detach_db writes it back there
+                    string ldf = Convert.ToString(args.FirstOrDefault(a => a.nome.Equals("@filename2", StringComparison.OrdinalIgnoreCase)).valor
+                        ?? args.Where(a => a.nome == "").ElementAtOrDefault(2).valor) ?? "";
+                    Exec("CREATE DATABASE " + Tradutor.Q(db) + " COMMENT " + Tradutor.L(Real(arq) + "|" + (ldf == "" ? "" : Real(ldf))));
                     var p = System.Diagnostics.Process.Start(new System.Diagnostics.ProcessStartInfo("sh",
                         new[] { "-c", "exec mariadb --socket=\"$0\" -uroot \"$1\" < \"$2\"", Servidor.Socket, db, arq.Replace('\\', '/') }) { RedirectStandardError = true });
                     string erro = p.StandardError.ReadToEnd(); p.WaitForExit();
@@ -739,21 +743,23 @@ class Executor : IDisposable
                     // the database's content into its files in the stand-in's data folder, as the catalogue lists them: the
                     // data file holds its tables, rows and views as mariadb-dump writes them, then its procedures, and
                     // sp_attach_db loads it again; then the database is taken off the server
-                    using var c = new MySqlCommand("SELECT schema_name, @@datadir FROM information_schema.schemata WHERE schema_name = @b", cn);
+                    using var c = new MySqlCommand("SELECT schema_name, @@datadir, schema_comment FROM information_schema.schemata WHERE schema_name = @b", cn);
                     c.Parameters.AddWithValue("@b", Convert.ToString(args[0].valor));
-                    string db, pasta;
+                    string db, pasta, comentario;
                     using (var r = c.ExecuteReader())
                     {
                         if (!r.Read()) throw new ErroSql(15010, $"The database '{args[0].valor}' does not exist. Supply a valid database name. To see available databases, use sys.databases.");
-                        db = r.GetString(0); pasta = r.GetString(1);
+                        db = r.GetString(0); pasta = r.GetString(1); comentario = r.IsDBNull(2) ? "" : r.GetString(2);
                     }
-                    string mdf = Path.Combine(pasta, db + ".mdf");
+                    // an attached database into the files it was attached from
+                    var anexo = comentario.Contains('|') ? comentario.Replace('\\', '/').Split('|') : new[] { "", "" };
+                    string mdf = anexo[0] != "" ? anexo[0] : Path.Combine(pasta, db + ".mdf");
                     Dump(mdf, db);
                     c.CommandText = "SELECT CONCAT('INSERT INTO tds.procedimentos VALUES (DATABASE(), X''', HEX(nome), ''', ', QUOTE(tipo), ', X''', HEX(texto), ''', ', QUOTE(criado), ');') FROM tds.procedimentos WHERE banco = @b";
                     var procedimentos = new List<string> { "DELETE FROM tds.procedimentos WHERE banco = DATABASE();" };
                     using (var r = c.ExecuteReader()) while (r.Read()) procedimentos.Add(r.GetString(0));
                     File.AppendAllLines(mdf, procedimentos);
-                    File.WriteAllText(Path.Combine(pasta, db + "_log.ldf"), $"-- {db} detached {DateTime.Now:yyyy-MM-dd HH:mm:ss}\n");
+                    File.WriteAllText(anexo[1] != "" ? anexo[1] : Path.Combine(pasta, db + "_log.ldf"), $"-- {db} detached {DateTime.Now:yyyy-MM-dd HH:mm:ss}\n");
                     Exec("DROP DATABASE " + Tradutor.Q(db));
                     c.CommandText = "DELETE FROM tds.procedimentos WHERE banco = @b";
                     c.ExecuteNonQuery();
@@ -852,7 +858,8 @@ class Executor : IDisposable
 
     void Backup(BackupDatabaseStatement bk, Tradutor tr, Escopo e)
     {
-        string db = bk.DatabaseName.Value ?? Convert.ToString(Avaliar(bk.DatabaseName.ValueExpression, tr, e));
+        // a name, or a variable or parameter holding it (BACKUP DATABASE @DBName)
+        string db = bk.DatabaseName.ValueExpression != null ? Convert.ToString(Avaliar(bk.DatabaseName.ValueExpression, tr, e)) : bk.DatabaseName.Value;
         foreach (var d in bk.Devices)
             Dump(Convert.ToString(Avaliar(d.PhysicalDevice, tr, e)).Replace('\\', '/'), "--databases", db);
         // WITH STATS: the progress messages, here once the copy is whole
@@ -860,6 +867,14 @@ class Executor : IDisposable
             w.Mensagem(false, 3211, 0, "100 percent processed.");
         w.Mensagem(false, 4035, 0, $"Processed database '{db}'.");
         w.Mensagem(false, 3014, 0, "BACKUP DATABASE successfully processed.");
+    }
+
+    // a file's real path (a link followed), with a backslash before its name as the catalogue gives it
+    static string Real(string arq)
+    {
+        var f = new FileInfo(arq.Replace('\\', '/'));
+        string real = f.ResolveLinkTarget(true)?.FullName ?? f.FullName;
+        return Path.GetDirectoryName(real) + "\\" + Path.GetFileName(real);
     }
 
     /// <summary>A database written to a file by mariadb-dump, as BACKUP and sp_detach_db write it.</summary>
