@@ -250,4 +250,86 @@ Public Class CapturaTests
             Local_("DELETE FROM [Abertura Caixa] WHERE [Operador Abertura] = 'CAIXA CE'")
         End Try
     End Sub
+    ' J-067-3: an order captured from the central and received at the store (054's delivery receipt
+    ' leaves it in [Pedidos Recebidos Central Entrega]) is reconciled by the capture pass: at the
+    ' central it goes to the store's table with the customer's last order recorded, and the store's
+    ' row goes
+    <Fact>
+    Public Sub PedidoRecebidoNaLojaCompensadoNaCentral()
+        SemeiaPedido()
+        Central_("DELETE FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = " & Cupom)
+        Dim tela = Principal()
+        Try
+            Passo(tela, "PedidoCarrega")
+            Dim local = CStr(Local_("SELECT [Nº Cupom] FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom).Rows(0)(0))
+            Dim comCls = CType(GetType(Central_de_Entrega.FRM_Principal).Assembly.GetType("Central_de_Entrega.Modulo").GetField("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
+            Assert.True(comCls.PedidoRecediboCEInsert(Config.ConexaoDados, local, False, ""))
+            Passo(tela, "PedidoCompensa")
+            Assert.Equal(-105, CInt(Central_("SELECT [MESA] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom).Rows(0)(0)))
+            Assert.Equal(Produto, CInt(Central_("SELECT [Código Produto] FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = " & Cupom).Rows(0)(0)))
+            Assert.Equal(0, Local_("SELECT * FROM [Pedidos Recebidos Central Entrega] WHERE [Nº Cupom Central] = " & Cupom).Rows.Count)
+        Finally
+            tela.Dispose()
+            Central_("DELETE FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = " & Cupom)
+            Local_("DELETE FROM [Pedidos Recebidos Central Entrega] WHERE [Nº Cupom Central] = " & Cupom)
+            LimpaPedido()
+        End Try
+    End Sub
+
+    ' J-067-8: signed in as 9999 the screen offers Capturar, which runs the capture pass (the
+    ' central's order sold at the store); Fim closes it once an operator with the right to it gives
+    ' his password on the keypad
+    <Fact>
+    Public Sub CapturarDo9999EFimComSenha()
+        SemeiaPedido()
+        Dim cripto As New ClasseSegurancaInterna
+        Local_("UPDATE [Funcionários] SET [Senha] = '" & cripto.CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
+        Local_("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'CENTRAL DE ENTREGAS'")
+        Local_("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Excluir], [Visualizar]) VALUES (1, 1, 'RETAGUARDA', 'CENTRAL DE ENTREGAS', 1, 0)")
+        Dim modulo = GetType(Central_de_Entrega.FRM_Principal).Assembly.GetType("Central_de_Entrega.Modulo")
+        modulo.GetField("ConfigUsuarioCodigo").SetValue(Nothing, "9999")
+        Dim tela = Principal()
+        Dim membro = Function(o As Object, nome As String) o.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
+        ' the password screen, answered on its keypad: operator 1, then his password (a refusal's
+        ' message closed and, after a few, the screen given up)
+        Dim relogio As New Windows.Forms.Timer With {.Interval = 200}
+        Dim mensagens As New List(Of String)
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                         mensagens.Add(String.Join("|", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
+                                         f.Close()
+                                     Next
+                                     If mensagens.Count > 2 Then Windows.Forms.Application.OpenForms.OfType(Of Central_de_Entrega.FRM_Password)().ToList().ForEach(Sub(f) f.Close())
+                                     For Each f In Windows.Forms.Application.OpenForms.OfType(Of Central_de_Entrega.FRM_Password)().Where(Function(x) x.Visible).ToList()
+                                         Dim teclado = membro(f, "ControleTeclado1")
+                                         For Each texto In {"1", "4321"}
+                                             CType(membro(teclado, "txtDisplay"), Windows.Forms.Control).Text = texto
+                                             teclado.GetType().GetMethod("btEnter", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(teclado, Nothing)
+                                         Next
+                                     Next
+                                 End Sub
+        ' the form's own Load and Closing handlers, which its constructor joins, and its field that
+        ' lets it close
+        Dim tipo = GetType(Central_de_Entrega.FRM_Principal)
+        tipo.GetField("AllowClose", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(tela, True)
+        AddHandler tela.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), tela, tipo.GetMethod("FRM_Principal_Load", BindingFlags.Instance Or BindingFlags.NonPublic)), EventHandler)
+        AddHandler tela.Closing, CType([Delegate].CreateDelegate(GetType(ComponentModel.CancelEventHandler), tela, tipo.GetMethod("FRM_Importacao_Caixas_Closing", BindingFlags.Instance Or BindingFlags.NonPublic)), ComponentModel.CancelEventHandler)
+        Try
+            tela.Show()
+            CType(membro(tela, "Timer1"), Windows.Forms.Timer).Enabled = False
+            Dim capturar = CType(membro(tela, "spbCapturar"), DevExpress.XtraEditors.SimpleButton)
+            Assert.True(capturar.Enabled, "Capturar")
+            Ambiente.FechandoMensagens(Sub() capturar.PerformClick())
+            Assert.Equal(1, Local_("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom).Rows.Count)
+            relogio.Start()
+            CType(membro(tela, "btnFim"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+            Assert.True(tela.IsDisposed OrElse Not tela.Visible, String.Join(" / ", mensagens))
+        Finally
+            relogio.Dispose()
+            tela.Dispose()
+            modulo.GetField("ConfigUsuarioCodigo").SetValue(Nothing, Nothing)
+            Local_("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'CENTRAL DE ENTREGAS'")
+            LimpaPedido()
+        End Try
+    End Sub
 End Class
