@@ -71,6 +71,8 @@ Public Class FrmPrincipal
         ConfigCanaisInicial = Util.Conversoes.Converters.CDbl2(Config.LeDadoArquivoIni("CONFIGURACOES GERAIS", "Terminal Inicial", "0", Ini))
         ConfigCanaisFinal = Util.Conversoes.Converters.CDbl2(Config.LeDadoArquivoIni("CONFIGURACOES GERAIS", "Terminal Final", Licenca_MT - 1, Ini))
         DigitoMaximoMesaArz = IIf(Config.LeDadoArquivoIni("CONFIGURACOES GERAIS", "14 Digito Mesa", "0", Ini) = "1", 14, 4)
+        ' the seconds a price-check terminal keeps a price before it asks for the next product
+        ConfigTempoLimpa = Util.Conversoes.Converters.CDbl2(Config.LeDadoArquivoIni("CONFIGURACOES GERAIS", "Tempo Limpa", "0", Ini))
         CompletaDigitoMesaArz = 16
         Porta = Util.Conversoes.Converters.CDbl2(Config.LeDadoArquivoIni("CONFIGURACOES COLLETER", "Serial", "1", Ini))
         Canais = ConfigCanaisFinal

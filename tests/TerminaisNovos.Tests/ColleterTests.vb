@@ -192,4 +192,31 @@ Public Class ColleterTests
             tela.Dispose()
         End Try
     End Sub
+    ' J-073-7: a price-check terminal (its operation in Terminais.ini) shows the price of the product
+    ' typed; left idle longer than the clear time, the next polling pass asks it for the next product
+    ' (on the display, through the Gradual display functions the reset uses)
+    <Fact>
+    Public Sub ConsultaDePrecoOciosaVoltaAoInicio()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+                          "VALUES (" & Produto & ", 'REFRIGERANTE MT', 6.5, 1, 0, 'F', 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
+        Dim ini = Path.Combine(Ambiente.Pasta, "C:/Ms/SelleRioNet/Terminais.ini")
+        File.WriteAllLines(ini, {"[OPERACOES TERMINAL 1]", "Modelo=CONSULTA DE PRECOS"})
+        Dim tela = Host()
+        Try
+            Campo("ConfigTempoLimpa").SetValue(Nothing, 1)
+            Dim log = Teclas(tela, "1 2 BOOT", "1 0 " & Produto)
+            Assert.Contains("REFRIGERANTE MT", log)
+            Dim display = Path.Combine(Ambiente.Pasta, "ProjDllVB.log")
+            File.Delete(display)
+            Threading.Thread.Sleep(1100)
+            Modulo.GetMethod("LeituraTerminais").Invoke(Nothing, {Lista(tela), Conectados(tela)})
+            Assert.Contains("T1 (0,0) Passe o produto:", File.ReadAllText(display))
+        Finally
+            tela.Dispose()
+            Campo("ConfigTempoLimpa").SetValue(Nothing, 0)
+            File.Delete(ini)
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+        End Try
+    End Sub
 End Class
