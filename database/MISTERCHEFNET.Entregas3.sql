@@ -36,7 +36,7 @@ FROM (SELECT M.[Quantidade], M.[Preço], M.[Valor Desconto], M.[AcrescimoFracion
        WHEN M.[Formulario] IN ('Cartão', 'Cartao') THEN 'Cartão'
        ELSE 'Mesa' END AS [TipoTela]
   FROM [Movimentação] M
-  WHERE M.[MESA] IS NOT NULL AND ISNULL(M.[ItemCancelado], 0) = 0 AND ISNULL(M.[Encerrado], 0) = 0
+  WHERE M.[MESA] IS NOT NULL AND ISNULL(M.[ItemCancelado], 0) = 0
   AND M.[Data/Hora] < @DataMovimento) A
 GROUP BY A.[TipoTela], A.[NumConta]
 ORDER BY A.[TipoTela], A.[NumConta]

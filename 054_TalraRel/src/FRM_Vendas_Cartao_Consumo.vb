@@ -76,9 +76,9 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
     Dim _maquina As String
     Dim vendaAberta As Boolean
     ''' <summary>
-    ''' Both form references are Nothing until an instance is assigned, so check them before use.
-    ''' </summary>
-    Dim FRM1 As FRM_Pagamento
+    ''' FRM1 is the payment screen the receipt fills; FRM2 is Nothing until an instance is assigned, so
+    ''' check it before use.
+    Dim FRM1 As New FRM_Pagamento
     Dim FRM2 As FRM_Vendas_Mapa_Mesas
 
     ''' <summary>

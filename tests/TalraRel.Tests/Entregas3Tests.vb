@@ -26,16 +26,17 @@ Public Class Entregas3Tests
         Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [MESA] IN (926802, 926803, 926804); DELETE FROM [Abertura Gaveta] WHERE [Operador] = 'TESTE GAVETA'")
     End Sub
 
-    ' 066: the accounts still open from before the business day are listed for their screens,
-    ' each with its total; one opened on the day itself is not
+    ' J-066-1, its first step: the accounts still open from before the business day (a table's
+    ' launched order among them) are listed for their screens, each with its total; one opened on
+    ' the day itself is not (the settling then stops at the ECF's licence check, see README)
     <Fact>
     Public Sub ContasAntigasAbertasListadasPorTela()
         Dim ontem As String = Today.AddDays(-1).ToString("yyyy-MM-dd")
-        Ambiente.Consulta("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Valor Desconto], [Formulario], [Forma Pagamento], [Data/Hora], [ItemCancelado]) VALUES " &
-                          "(926802, NULL, 601, 'PIZZA', 2, 10, 1, 'Mesa', NULL, '" & ontem & " 20:00', 0), " &
-                          "(926802, NULL, 602, 'SUCO', 1, 5, 0, 'Mesa', NULL, '" & ontem & " 20:05', 1), " &
-                          "(926803, 926813, 601, 'PIZZA', 1, 30, 0, 'Entrega', 'CHEQUE', '" & ontem & " 21:00', 0), " &
-                          "(926804, NULL, 601, 'PIZZA', 1, 30, 0, 'Mesa', NULL, GETDATE(), 0)")
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Valor Desconto], [Formulario], [Forma Pagamento], [Data/Hora], [ItemCancelado], [Encerrado]) VALUES " &
+                          "(926802, NULL, 601, 'PIZZA', 2, 10, 1, 'Mesa', NULL, '" & ontem & " 20:00', 0, 1), " &
+                          "(926802, NULL, 602, 'SUCO', 1, 5, 0, 'Mesa', NULL, '" & ontem & " 20:05', 1, 1), " &
+                          "(926803, 926813, 601, 'PIZZA', 1, 30, 0, 'Entrega', 'CHEQUE', '" & ontem & " 21:00', 0, 0), " &
+                          "(926804, NULL, 601, 'PIZZA', 1, 30, 0, 'Mesa', NULL, GETDATE(), 0, 1)")
         Dim tipo As Type = GetType(RecebeVendasPendente.DadosPagamentoPendenteTo).Assembly.GetType("RecebeVendasPendente.PagamentoContaPendenteBo")
         Dim bo As Object = Activator.CreateInstance(tipo)
         Dim contas = CType(tipo.GetMethod("ListarContasPendentes").Invoke(bo, New Object() {1, Today.ToString("dd/MM/yyyy")}), List(Of RecebeVendasPendente.DadosPagamentoPendenteTo))
