@@ -23,14 +23,17 @@ Partial Public Class FerramentasTests
         File.Copy(CStr(arquivos.Rows(1)(0)).Replace("\", "/"), Path.Combine(pasta, "MISTERCHEFNET_log.LDF"), True)
     End Sub
 
-    ' a folder of the working folder that the SQL Server stand-in (which takes Windows paths
-    ' relative to run/) sees as the same: run/'s is linked to it
+    ' where the SQL Server stand-in, which takes Windows paths relative to run/, sees a path
+    Private Shared Function Vista(ByVal relativa As String) As String
+        Return Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../run", relativa))
+    End Function
+
+    ' a folder of the working folder that the stand-in sees as the same: run/'s is linked to it
     Private Shared Function PastaVista(ByVal relativa As String) As String
         Dim pasta = Path.Combine(Ambiente.Pasta, relativa)
         Directory.CreateDirectory(pasta)
-        Dim vista = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../run", relativa))
-        Directory.CreateDirectory(Path.GetDirectoryName(vista))
-        Executa("ln", "-sfn """ & pasta & """ """ & vista & """")
+        Directory.CreateDirectory(Path.GetDirectoryName(Vista(relativa)))
+        Executa("ln", "-sfn """ & pasta & """ """ & Vista(relativa) & """")
         Return pasta
     End Function
 
@@ -66,6 +69,7 @@ Partial Public Class FerramentasTests
         Finally
             Config.ConexaoDadosLocal = local
             Config.BancoDadosLocal = bancoLocal
+            Executa("rm", "-f """ & Vista("C:/Ms/MisterChefNet/Dados/Suporte") & """")
             Consulta("master", "DROP DATABASE IF EXISTS [" & banco & "]; DROP DATABASE IF EXISTS [Suporte]")
         End Try
     End Sub
@@ -80,7 +84,7 @@ Partial Public Class FerramentasTests
         ArquivosDoBanco("FERRAMENTASNOVO", escolhido)
         ' the database's files as the program and the stand-in both see them
         Dim dados = Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Dados")
-        Dim vistos = {"MISTERCHEFNET.MDF", "MISTERCHEFNET_log.LDF"}.Select(Function(n) Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../run/C:/Ms/MisterChefNet/Dados", n))).ToList()
+        Dim vistos = {"MISTERCHEFNET.MDF", "MISTERCHEFNET_log.LDF"}.Select(Function(n) Vista("C:/Ms/MisterChefNet/Dados/" & n)).ToList()
         For Each visto In vistos
             Executa("ln", "-sfn """ & Path.Combine(dados, Path.GetFileName(visto)) & """ """ & visto & """")
         Next
@@ -117,6 +121,10 @@ Partial Public Class FerramentasTests
             relogio.Dispose()
             Config.dtBaseMDB = anterior
             vistos.ForEach(AddressOf File.Delete)
+            ' the backup it made, which the stand-in writes under run/
+            For Each copia In Directory.GetFiles(Vista("C:/Ms/MisterChefNet/Dados"), banco & "_Troca Banco_*.bak")
+                File.Delete(copia)
+            Next
             Consulta("master", "DROP DATABASE IF EXISTS [" & banco & "]")
         End Try
     End Sub
