@@ -285,6 +285,7 @@ Public Class FerramentasTests
 
     ' J-019-18: ECF › Ajustar Horário de Verão › Pririro (the Bematech printer) switches the
     ' printer's daylight-saving flag (fiscal flag 4) each time it is run
+    ' J-063-16 (its ECF half): the ECF library's AlteraHoraVeraoECF on the Bematech stand-in
     <Fact>
     Public Sub HorarioDeVeraoNoECFBematech()
         Dim flags = Function() If(File.Exists("BemaFI32.ecf"), CInt(File.ReadAllText("BemaFI32.ecf").Split(" "c)(13)), 0)

@@ -13,6 +13,7 @@ Public Class InfosTests
         Ambiente.Prepara()
     End Sub
 
+    ' J-069-4: the list is made by ProcPAF's GeraMD5All, as the screen calls it
     <Fact>
     Public Sub TelaMostraOsDadosDoPafEGravaOMD5DaLista()
         ' the laudo file is read when Config is first used, so it is written before

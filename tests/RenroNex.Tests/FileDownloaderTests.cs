@@ -22,6 +22,7 @@ namespace RenroNex.Tests
             Directory.Delete(_pasta, true);
         }
 
+        // J-056-5: an HTTP download resumed from its partial file, with progress and its error event
         [Fact]
         public void DownloadHttpContinuaDoArquivoParcialEAvisaErro()
         {
@@ -62,6 +63,7 @@ namespace RenroNex.Tests
             }
         }
 
+        // J-056-5: an FTP download, the folder's list and a file deleted
         [Fact]
         public void FtpBaixaListaEApaga()
         {

@@ -29,6 +29,7 @@ namespace RenroNex.Tests
 
     public class XMLParseHelperTests
     {
+        // J-056-3: an object to XML and back, also from base64
         [Fact]
         public void ObjetoViraXmlEVolta()
         {
@@ -48,6 +49,7 @@ namespace RenroNex.Tests
             Assert.Equal(pedido.Data, lido.Data);
         }
 
+        // J-056-3: the safe read of a node found by its name
         [Fact]
         public void LeituraSeguraPreenchePorNomeDeElementoAtributoELista()
         {
