@@ -1,0 +1,141 @@
+Imports System.IO
+Imports ClassesMisterChefNet
+Imports ClassesMisterChefNet.Configuracoes
+Imports TorneVan
+Imports Xunit
+
+''' <summary>
+''' Jobs of the ECF library's facade (ClassesFiscais, the model as first argument) on a Bematech
+''' MP4200 (the BemaFI32.dll stand-in, its memory in BemaFI32.ecf and its print log in BemaFI32.txt
+''' in the working folder). A job whose facade first checks the printer's serial against the
+''' licence (serieCompara) is run from behind that check, on the back-end the facade hands it to.
+''' </summary>
+Public Class ClassesFiscaisTests
+    Private Const Modelo As String = "BEMATECH MP4200"
+    Private ReadOnly ecf As New ClassesFiscais
+    Private ReadOnly bema As ClassesBematech
+
+    Public Sub New()
+        Ambiente.Prepara()
+        Assert.True(New ClasseFuncoesGerais().ConfiguracaoMrCHEF(True, False))
+        bema = Singleton(Of ClassesBematech).Instance()
+    End Sub
+
+    ''' <summary>
+    ''' The printer's memory: serial, CNPJ, IE, COO, CCF, CRZ, CRO, GNF, CER, GT, cancelled (cents),
+    ''' subtotal, paid, fiscal flags ...
+    ''' </summary>
+    Private Function Memoria() As Long()
+        If Not File.Exists("BemaFI32.ecf") Then Return New Long(15) {}
+        Return File.ReadAllText("BemaFI32.ecf").Split(" "c).Select(Function(x) If(IsNumeric(x), CLng(x), 0L)).ToArray()
+    End Function
+
+    ''' <summary>The print log's lines written while the job ran.</summary>
+    Private Function Imprimindo(ByVal job As Action) As String()
+        Dim antes As Integer = If(File.Exists("BemaFI32.txt"), File.ReadAllLines("BemaFI32.txt").Length, 0)
+        Assert.Empty(Ambiente.FechandoMensagens(Sub() job()))
+        Return File.ReadAllLines("BemaFI32.txt").Skip(antes).ToArray()
+    End Function
+
+    Private Sub AbreCupomComItens(ByVal itens As Integer)
+        Assert.True(bema.BematechAbreCupomECF("", "SP", "BE091010100011234567", "", False, False, False))
+        For i As Integer = 1 To itens
+            Assert.True(bema.BematechImprimeItemECF("000123", "REFRIGERANTE LATA", "1800", "I", "2", "2", "4,50", "$", "0", False, "UN", False, "SP", "BE091010100011234567", False, False))
+        Next
+    End Sub
+
+    ' J-063-1 and J-042-1's driver: the printer is prepared (the driver's BemaFI32.ini), its port
+    ' opened, the truncation programmed and the driver closed
+    <Fact>
+    Public Sub J063_1_ImpressoraPreparadaAbertaEFechada()
+        Dim impresso = Imprimindo(Sub()
+                                    Assert.True(ecf.CarregaDLLECF(Modelo, "SP", "", ""))
+                                    Assert.True(ecf.AbrePortaECF(Modelo, ""))
+                                    Assert.True(ecf.ProgramaTruncamento(Modelo))
+                                    Assert.True(ecf.FechaDriverECF(Modelo))
+                                End Sub)
+        Assert.Empty(impresso)
+        Assert.Equal("C:\Bematech\", Config.LeDadoArquivoIni("Sistema", "Path", "", ClasseFuncoesGerais.ConfigDiretorioSistemaWindows & "BemaFI32.ini"))
+        Assert.True(Directory.Exists("C:/Bematech"))
+    End Sub
+
+    ' J-063-2 with J-042-1: the printer answers it is on, its CNPJ and IE, its clock agrees with the
+    ' PC's; its serial is then checked against the licence, absent here, and refused
+    <Fact>
+    Public Sub J063_2_IdentidadeLidaESerieConferidaComALicenca()
+        Assert.True(ecf.ValidaLigadoECF(Modelo, False))
+        Dim memoria = File.ReadAllText("BemaFI32.ecf").Split(" "c)
+        Assert.Equal(memoria(1), ecf.CNPJMFD(Modelo))
+        Assert.True(ecf.dataCompara(Modelo))
+        Dim aceita As Boolean = True
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() aceita = ecf.serieCompara(Modelo, False, "SP", True))
+        Assert.False(aceita)
+        Assert.NotEmpty(mensagens)
+    End Sub
+
+    ' J-063-3: at start-up a receipt left open on the printer is cancelled
+    <Fact>
+    Public Sub J063_3_CupomDeixadoAbertoECancelado()
+        AbreCupomComItens(1)
+        Dim antes = Memoria()
+        Assert.Equal(1L, antes(13) And 1)
+        Dim impresso = Imprimindo(Sub() Assert.True(ecf.ChecaCuponsAbertos(Modelo)))
+        Assert.Contains(impresso, Function(l) l.StartsWith("CancelaCupom|"))
+        Dim depois = Memoria()
+        Assert.Equal(0L, depois(13) And 1)
+        Assert.Equal(antes(10) + 900, depois(10))
+    End Sub
+
+    ' J-063-5: an item cancelled on the open receipt is marked cancelled in the till's item log
+    <Fact>
+    Public Sub J063_5_ItemCanceladoNoCupomENoLog()
+        AbreCupomComItens(2)
+        Dim coo As Long = Memoria()(3)
+        Ambiente.Consulta("DELETE FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = 'TESTE063CANC'; " &
+                          "INSERT INTO [ECF Item Log Local] ([Nº Serie ECF], [Nº ECF], [COO], [Numero Item], [Nome Item], [Cancelado]) VALUES " &
+                          "('TESTE063CANC', 1, " & coo & ", 1, 'REFRIGERANTE LATA', 'N'), ('TESTE063CANC', 1, " & coo & ", 2, 'REFRIGERANTE LATA', 'N')")
+        Try
+            Dim impresso = Imprimindo(Sub() Assert.True(ecf.CancelaItemECF(Modelo, "002", "1", "1", True, Config.ConexaoDados, "TESTE063CANC", "1")))
+            Assert.Contains("CancelaItem|002||", impresso)
+            Dim cancelados = Ambiente.Consulta("SELECT [Numero Item], [Cancelado] FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = 'TESTE063CANC' ORDER BY [Numero Item]").Rows
+            Assert.Equal({"N", "S"}, cancelados.Cast(Of DataRow).Select(Function(r) CStr(r("Cancelado"))).ToArray())
+        Finally
+            Ambiente.Consulta("DELETE FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = 'TESTE063CANC'")
+            ecf.ChecaCuponsAbertos(Modelo)
+        End Try
+    End Sub
+
+    ' J-063-8: a change voucher (contra-vale) printed as a linked non-fiscal receipt
+    <Fact>
+    Public Sub J063_8_ContraValeImpresso()
+        Dim antes = Memoria()
+        Dim impresso = Imprimindo(Sub() Assert.True(ecf.ContraValeImprimeECF(Modelo, "Dinheiro", "5,00", "20,00", False, Config.ConexaoDados, "", "", "1", "1", "1", "SP", False)))
+        Assert.Contains(impresso, Function(l) l.StartsWith("AbreVinculado|"))
+        Assert.Contains(impresso, Function(l) l.StartsWith("FechaVinculado|"))
+        Assert.Equal(antes(7) + 1, Memoria()(7))
+    End Sub
+
+    ' J-063-15: the drawer is opened (and its opening recorded for the operator and register), its
+    ' state read, and the paper cut
+    <Fact>
+    Public Sub J063_15_GavetaEGuilhotina()
+        Dim operador = Config.ConfigUsuarioNome, caixa = Config.CaixaNumero
+        Config.ConfigUsuarioNome = "TESTE GAVETA063"
+        Config.CaixaNumero = "7"
+        Ambiente.Consulta("DELETE FROM [Abertura Gaveta] WHERE [Operador] = 'TESTE GAVETA063'")
+        Try
+            Dim impresso = Imprimindo(Sub()
+                                        Assert.True(ecf.AbreGavetaECF(Modelo, False))
+                                        Assert.True(ecf.GavetaValidaEstado(Modelo))
+                                        Assert.True(ecf.AcionaGuilhotinaECF(Modelo))
+                                    End Sub)
+            Assert.Equal({"AcionaGaveta|||", "AcionaGuilhotina|"}, impresso.Select(Function(l) If(l.StartsWith("AcionaGuilhotina|"), "AcionaGuilhotina|", l)).ToArray())
+            Assert.Equal(7, CInt(Ambiente.Consulta("SELECT [Nº Caixa] FROM [Abertura Gaveta] WHERE [Operador] = 'TESTE GAVETA063'").Rows.Cast(Of DataRow).Single()(0)))
+        Finally
+            Config.ConfigUsuarioNome = operador
+            Config.CaixaNumero = caixa
+            Ambiente.Consulta("DELETE FROM [Abertura Gaveta] WHERE [Operador] = 'TESTE GAVETA063'")
+        End Try
+    End Sub
+
+End Class
