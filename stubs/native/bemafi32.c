@@ -216,6 +216,17 @@ int Bematech_FI_ReducaoZ(const char *d, const char *h)
     flags &= ~3;
     return imprime("ReducaoZ", d, h, "");
 }
+/* the fiscal memory's reading (LMF) of a period of dates, printed as a document of its own;
+   the CV0909 form also takes the kind, c (complete) or s (simplified) */
+int Bematech_FI_LeituraMemoriaFiscalDataCV0909(const char *inicio, const char *fim, const char *tipo)
+{
+    carrega(); coo++;
+    return imprime("LeituraMemoriaFiscalData", inicio, fim, tipo);
+}
+int Bematech_FI_LeituraMemoriaFiscalData(const char *inicio, const char *fim)
+{
+    return Bematech_FI_LeituraMemoriaFiscalDataCV0909(inicio, fim, "c");
+}
 
 /* set-up and drawer */
 int Bematech_FI_FechaPortaSerial(void) { return 1; }

@@ -115,6 +115,32 @@ Public Class ClassesFiscaisTests
         Assert.Equal(antes(7) + 1, Memoria()(7))
     End Sub
 
+    ' J-063-10: a management report of free text, as the facade prints it once its checks
+    ' (date, the serial against the licence, grand total) have passed: its lines, then the report
+    ' closed
+    <Fact>
+    Public Sub J063_10_RelatorioGerencialImpresso()
+        Dim impresso = Imprimindo(Sub()
+                                      Assert.True(bema.BematechImprimeRelatorioGerencialECF("MESAS EM ABERTO" & vbCrLf & "MESA 12   R$ 45,00", False))
+                                      Assert.True(bema.BematechFechaRelatorioGerencialECF(False))
+                                  End Sub)
+        Dim texto = String.Join(vbLf, impresso)
+        Assert.StartsWith("Gerencial|", impresso(0))
+        Assert.Contains("MESA 12   R$ 45,00", texto)
+        Assert.StartsWith("FechaGerencial|", impresso.Last())
+    End Sub
+
+    ' J-063-12: the fiscal memory's reading of a period of dates, as the facade hands it on once the
+    ' serial has passed its check against the licence
+    <Fact>
+    Public Sub J063_12_LeituraDaMemoriaFiscalPorData()
+        Dim antes = Memoria()
+        Dim impresso = Imprimindo(Sub() Assert.True(bema.BematechLeituraMemoriaDataECF("01/11/2026", "30/11/2026", False, False)))
+        Assert.Single(impresso)
+        Assert.StartsWith("LeituraMemoriaFiscalData|01/11/2026|30/11/2026|", impresso(0))
+        Assert.Equal(antes(3) + 1, Memoria()(3))
+    End Sub
+
     ' J-063-15: the drawer is opened (and its opening recorded for the operator and register), its
     ' state read, and the paper cut
     <Fact>
