@@ -114,6 +114,7 @@ Public Class FiscalTests
 
     ' J-054-103: the SINTEGRA file of February 2013 (report 35's screen) for the store: its
     ' heading records (10, 11) and its closing one (90) with the store's CNPJ
+    ' J-069-6: written by ProcPAF's Frm_Vendas_Periodo (FrmSintegra), as the screen hands it on
     <Fact>
     Public Sub SintegraDoMes()
         ' the licence holder's data, as a passed licence check leaves it
@@ -141,6 +142,7 @@ Public Class FiscalTests
 
     ' J-054-104: the SPED Fiscal file of February 2013 (report 85's screen, profile A as it
     ' opens) holds the store's 0000 and the NF-e the screen issued that month as its C100
+    ' J-069-6: written by ProcPAF's Frm_Vendas_Periodo (FrmEFD), as the screen hands it on
     <Fact>
     Public Sub SpedFiscalDoMesComC100()
         Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [nf-e] = 1 AND [coo] = 93042")
