@@ -663,7 +663,7 @@ namespace RenbeTia {
                                         new ListViewItem.ListViewSubItem() { Name = "Col_Produto", Text = dt.Rows[i]["Nome Produto"].ToString() }},
                                         0);
                 _LV.SubItems.Add(new ListViewItem.ListViewSubItem() { Name = "", Text = "" });
-                _LV.SubItems.Add(new ListViewItem.ListViewSubItem() { Name = "Col_Qtde", Text = dt.Rows[i]["Quantidade"].ToString() });
+                _LV.SubItems.Add(new ListViewItem.ListViewSubItem() { Name = "Col_Qtde", Text = dt.Rows[i]["Quantidade"].ToDecimal().ToString("0.####") });
                 // Line value is quantity times price minus that discount column. For example, 2 ×
                 // 10.00 − 1.50 gives 18.50.
                 _LV.SubItems.Add(new ListViewItem.ListViewSubItem() { Name = "Col_Valor", Text = ((dt.Rows[i]["Quantidade"].ToDecimal() * dt.Rows[i]["Preço"].ToDecimal()) - dt.Rows[i]["descontoSocioTorcedor"].ToDecimal()).ToString() });
