@@ -514,7 +514,7 @@ namespace ImportadorFechamentoCaixa
 
         private void enviarArquivosSolicitacaoPendente(FechamentoDTO fechamento, int inicioIntrevaloFaltante, int fimIntrevaloFaltante)
         {
-            if (DadosGerais.EnviarArquivoSolicitacaoPendente)
+            if (!DadosGerais.EnviarArquivoSolicitacaoPendente)
                 return;
 
             for (int i = inicioIntrevaloFaltante; i < fimIntrevaloFaltante; i++)
@@ -522,7 +522,7 @@ namespace ImportadorFechamentoCaixa
                 // criar os arquivos de solicitação
                 string nomeArquivoSolicitacao = string.Format("LJ{0}CX{1}No{2}.txt", fechamento.Loja, fechamento.NumeroCaixa, i);
                 progressChanged(string.Format("Enviando solicitação {0}", nomeArquivoSolicitacao));
-                string caminhoArquivoSolicitacao = Path.Combine(DiretorioLocalSolicitacoes, nomeArquivoSolicitacao);
+                string caminhoArquivoSolicitacao = DiretorioLocalSolicitacoes + nomeArquivoSolicitacao;
                 string padrao = string.Format("LJ{0}CX{1}DT*No{2}Per*.mdb", fechamento.Loja, fechamento.NumeroCaixa, i);
                 // A request is skipped if its .txt already exists locally, or if a .mdb for that
                 // closing number is already waiting in the folder. This avoids asking again for
