@@ -3,6 +3,7 @@ using System.Collections.Generic;
 using System.Data.SqlClient;
 using System.IO;
 using System.Linq;
+using System.Reflection;
 using System.Threading;
 using ImportadorFechamentoCaixa;
 using Xunit;
@@ -29,11 +30,10 @@ namespace ImportadorFechamentoCaixa.Tests
             }
         }
 
-        // J-047-3: imported in sequence, a store's closing No 7 when No 4 was the last received is
-        // held back, and the store is asked for Nos 5 and 6: a request file each, sent to the
-        // store's Solicitacao folder of the register in the head office's FTP database folder
-        [Fact]
-        public void FechamentoForaDeSequenciaPedeOsQueFaltam()
+        // the working folder as the importer's PC has it: the INI files pointing at the SQL Server
+        // stand-in, each spelling of the folders the code names, the closings' folders, and the
+        // importer's settings as its window leaves them between runs (not stopped)
+        static string Pasta()
         {
             string pasta = Path.Combine(Path.GetTempPath(), "solicitacao" + Guid.NewGuid().ToString("N"));
             string raiz = Path.Combine(pasta, "ftp");
@@ -46,7 +46,6 @@ namespace ImportadorFechamentoCaixa.Tests
             foreach (string arquivoIni in new[] { "misterchefnet.ini", "Misterchefnet.ini", "MisterChefNet.ini", "MISTERCHEFNET.INI" })
                 File.WriteAllText(Path.Combine(pasta, "C:/Ms/MisterChefNet", arquivoIni), ini);
             File.WriteAllText(Path.Combine(pasta, "C:/Ms/dravedex/dravedex.ini"), "[Rede]\nSenha=\n[Rede Local]\nSenha=\n");
-            // the importer's settings as its window leaves them between runs: not stopped
             File.WriteAllText(Path.Combine(pasta, "C:/Ms/MisterChefNet/Importacao.ini"), "[Geral]\nStop=0\n");
             symlink("C:", Path.Combine(pasta, "c:"));
             symlink("Ms", Path.Combine(pasta, "C:/ms"));
@@ -54,6 +53,16 @@ namespace ImportadorFechamentoCaixa.Tests
             symlink("MisterChefNet", Path.Combine(pasta, "C:/Ms/Misterchefnet"));
             symlink("SelleRioNet", Path.Combine(pasta, "C:/Ms/sellerionet"));
             symlink("dravedex", Path.Combine(pasta, "C:/Ms/DraveDex"));
+            return pasta;
+        }
+
+        // J-047-3: imported in sequence, a store's closing No 7 when No 4 was the last received is
+        // held back, and the store is asked for Nos 5 and 6: a request file each, sent to the
+        // store's Solicitacao folder of the register in the head office's FTP database folder
+        [Fact]
+        public void FechamentoForaDeSequenciaPedeOsQueFaltam()
+        {
+            string pasta = Pasta(), raiz = Path.Combine(pasta, "ftp");
             Executar("DELETE FROM [Fechamentos Recebidos] WHERE [Loja] = 967; INSERT INTO [Fechamentos Recebidos] ([Loja], [Nº Caixa], [Nº Fechamento], [Nº Fechamento 2]) VALUES (967, 967, 4, 4)");
             int porta = 21000 + new Random().Next(5000);
             var ftp = Ftp.Servidor.Iniciar(raiz, porta, "loja", "s3nha");
@@ -80,6 +89,49 @@ namespace ImportadorFechamentoCaixa.Tests
                 Environment.CurrentDirectory = anterior;
                 ftp.StopAsync(CancellationToken.None).Wait();
                 Executar("DELETE FROM [Fechamentos Recebidos] WHERE [Loja] = 967");
+            }
+        }
+
+        // J-047-5: the window takes its interval (minutes) and AutoStart from the importer's INI,
+        // and at the timer's tick it fetches the closings on the head office's FTP (the [FTP] site
+        // of the settings) and lists them
+        [Fact]
+        public void ImportacaoAutomaticaNoIntervaloDoIni()
+        {
+            string pasta = Pasta(), raiz = Path.Combine(pasta, "ftp");
+            int porta = 21000 + new Random().Next(5000);
+            File.AppendAllText(Path.Combine(pasta, "C:/Ms/dravedex/dravedex.ini"), "[FTP]\nSite=127.0.0.1:" + porta + "\nUsuario=loja\nSenha=s3nha\n");
+            File.AppendAllText(Path.Combine(pasta, "C:/Ms/MisterChefNet/Importacao.ini"), "AutoStart=1\n[Tempo]\nMinutos=3\n");
+            string nome = "LJ0968CX968DT01022026No0001Per01";
+            using (var zip = new ICSharpCode.SharpZipLib.Zip.ZipOutputStream(File.Create(Path.Combine(raiz, "database", nome + ".zip"))))
+            {
+                zip.Password = "ZIP_PASSWORD_PLACEHOLDER";
+                zip.PutNextEntry(new ICSharpCode.SharpZipLib.Zip.ZipEntry(nome + ".mdb"));
+                zip.Write(new byte[] { 1, 2, 3 }, 0, 3);
+            }
+            var ftp = Ftp.Servidor.Iniciar(raiz, porta, "loja", "s3nha");
+            string anterior = Environment.CurrentDirectory;
+            Environment.CurrentDirectory = pasta;
+            try
+            {
+                using (var tela = new frmImportacao())
+                {
+                    tela.Show();
+                    var timer = (System.Windows.Forms.Timer)typeof(frmImportacao).GetField("timerImportacao", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(tela);
+                    Assert.Equal(180000, timer.Interval);
+                    Assert.True(timer.Enabled);
+                    typeof(frmImportacao).GetMethod("timerImportacao_Tick", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(tela, new object[] { timer, EventArgs.Empty });
+                    var grade = (System.Windows.Forms.DataGridView)typeof(frmImportacao).GetField("gridFechamentos", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(tela);
+                    var fechamento = Assert.Single((List<FechamentoDTO>)grade.DataSource);
+                    Assert.Equal(968, fechamento.NumeroCaixa);
+                    Assert.False(File.Exists(Path.Combine(raiz, "database", nome + ".zip")));
+                    Assert.True(timer.Enabled);
+                }
+            }
+            finally
+            {
+                Environment.CurrentDirectory = anterior;
+                ftp.StopAsync(CancellationToken.None).Wait();
             }
         }
     }
