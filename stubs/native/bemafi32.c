@@ -266,3 +266,72 @@ int Bematech_FI_GeraRegistrosCAT52MFD(const char *arquivo, const char *data)
     fclose(f);
     return imprime("GeraRegistrosCAT52MFD", arquivo, data, nome);
 }
+
+/* the restaurant printer (FIR): the tables' items are kept in the printer's memory, one line each
+   in BemaFI32.mesas (table|code|description|rate|quantity in thousandths|price in cents), until
+   the table's receipt is opened (its items then go on the receipt) or they are cancelled or moved */
+static int mesa_item(const char *linha, char *mesa, char *codigo)
+{
+    return sscanf(linha, "%31[^|]|%31[^|]|", mesa, codigo) == 2;
+}
+
+/* rewrites the tables' memory: each line of table `de` (and, if given, of product `codigo`) is
+   dropped (para NULL) or moved to table `para`; `so_um` stops after the first. Gives the items'
+   total in cents of the lines it took. */
+static long long mesas_reescreve(const char *de, const char *codigo, const char *para, int so_um)
+{
+    FILE *f = fopen("BemaFI32.mesas", "r"), *g = fopen("BemaFI32.mesas.novo", "w");
+    char linha[512], mesa[32], cod[32];
+    long long total = 0;
+    int feito = 0;
+    if (!g) { if (f) fclose(f); return 0; }
+    while (f && fgets(linha, sizeof linha, f)) {
+        if (!feito && mesa_item(linha, mesa, cod) && atoi(mesa) == atoi(de) && (!codigo || strcmp(cod, codigo) == 0)) {
+            char *p = strrchr(linha, '|'), *q = p;
+            long long preco = atoll(p + 1), qtd;
+            *q = 0; q = strrchr(linha, '|'); qtd = atoll(q + 1); *p = '|';
+            total += preco * qtd / 1000;
+            if (para) fprintf(g, "%s%s", para, strchr(linha, '|'));
+            if (so_um) feito = 1;
+            continue;
+        }
+        fputs(linha, g);
+    }
+    if (f) fclose(f);
+    fclose(g);
+    rename("BemaFI32.mesas.novo", "BemaFI32.mesas");
+    return total;
+}
+
+int Bematech_FIR_RegistraVenda(const char *mesa, const char *codigo, const char *descricao, const char *aliquota,
+                               const char *quantidade, const char *preco, const char *acrescimoDesconto, const char *v)
+{
+    FILE *f = fopen("BemaFI32.mesas", "a");
+    if (!f) return 0;
+    fprintf(f, "%d|%s|%s|%s|%lld|%lld\n", atoi(mesa), codigo, descricao, aliquota, valor(quantidade, 3), valor(preco, 2));
+    fclose(f);
+    return imprime("RegistraVenda", mesa, descricao, quantidade);
+}
+int Bematech_FIR_CancelaVenda(const char *mesa, const char *codigo, const char *descricao, const char *aliquota,
+                              const char *quantidade, const char *preco, const char *acrescimoDesconto, const char *v)
+{
+    mesas_reescreve(mesa, codigo, NULL, 1);
+    return imprime("CancelaVenda", mesa, descricao, quantidade);
+}
+int Bematech_FIR_TransferenciaMesa(const char *origem, const char *destino)
+{
+    char para[32];
+    snprintf(para, sizeof para, "%d", atoi(destino));
+    mesas_reescreve(origem, NULL, para, 0);
+    return imprime("TransferenciaMesa", origem, destino, "");
+}
+/* the receipt of the table: opened with the table's items on it, which leave the table */
+int Bematech_FIR_AbreCupomRestaurante(const char *mesa, const char *cpf)
+{
+    abre(cpf);
+    long long total = mesas_reescreve(mesa, NULL, NULL, 0);
+    carrega();
+    subtotal += total;
+    return imprime("AbreCupomRestaurante", mesa, cpf, "");
+}
+int Bematech_FIR_ImprimeCardapio(void) { return imprime("Cardapio", "", "", ""); }

@@ -105,6 +105,28 @@ Public Class ClassesFiscaisTests
         End Try
     End Sub
 
+    ' J-063-6: on the restaurant printer a table's items are registered in the printer, the table
+    ' is moved to another, whose receipt opens with those items and is paid; the menu is printed
+    <Fact>
+    Public Sub J063_6_MesaNaImpressoraDeRestaurante()
+        Const Restaurante As String = "BEMATECH RESTAURANTE"
+        Dim antes = Memoria()
+        Dim impresso = Imprimindo(Sub()
+                                      Assert.True(bema.BematechImprimeItemECFRestaurante("9621", "000123", "REFRIGERANTE LATA", "1800", "I", "2", "2", "4,50", "$", "0", False, False, "SP", "BE091010100011234567"))
+                                      Assert.True(bema.BematechImprimeItemECFRestaurante("9621", "000124", "AGUA MINERAL", "1800", "I", "1", "2", "3,00", "$", "0", False, False, "SP", "BE091010100011234567"))
+                                      Assert.True(ecf.TransfereMesaTotalECFRestaurante(Restaurante, "9621", "9622"))
+                                      Assert.True(ecf.AbreCupomECF_R(Restaurante, "9622", "", "SP", "BE091010100011234567", False))
+                                      Assert.True(bema.BematechTotalizaECF("0", False, False, False))
+                                      Assert.True(bema.BematechFormaPagamentoECF("Dinheiro", "20,00"))
+                                      Assert.True(bema.BematechFechaCupomECF(""))
+                                      Assert.True(ecf.CardapioECFRestaurante(Restaurante))
+                                  End Sub)
+        Assert.Contains("TransferenciaMesa|9621|9622|", impresso)
+        Assert.Contains(impresso, Function(l) l.StartsWith("AbreCupomRestaurante|9622|"))
+        Assert.Equal(antes(9) + 1200, Memoria()(9))
+        Assert.Equal("Cardapio|||", impresso.Last())
+    End Sub
+
     ' J-063-8: a change voucher (contra-vale) printed as a linked non-fiscal receipt
     <Fact>
     Public Sub J063_8_ContraValeImpresso()
