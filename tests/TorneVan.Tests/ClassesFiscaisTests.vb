@@ -12,12 +12,13 @@ Imports Xunit
 ''' </summary>
 Public Class ClassesFiscaisTests
     Private Const Modelo As String = "BEMATECH MP4200"
-    Private ReadOnly ecf As New ClassesFiscais
+    Private ReadOnly ecf As ClassesFiscais
     Private ReadOnly bema As ClassesBematech
 
     Public Sub New()
         Ambiente.Prepara()
         Assert.True(New ClasseFuncoesGerais().ConfiguracaoMrCHEF(True, False))
+        ecf = New ClassesFiscais
         bema = Singleton(Of ClassesBematech).Instance()
     End Sub
 
