@@ -6678,7 +6678,10 @@ CREATE TABLE [Visualiza Produtos Vendidos] (
 )
 GO
 CREATE TABLE [VISUALIZA PRODUTOS VENDIDOS ESTOQUE] (
-[Loja] int NULL
+[Loja] int NULL,
+[Código Produto] float NULL,
+[Quantidade] decimal(18,4) NULL,
+[Data Movimento] datetime NULL
 )
 GO
 CREATE TABLE [Visualiza Resumo] (

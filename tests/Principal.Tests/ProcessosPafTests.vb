@@ -1,0 +1,41 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>
+''' The PAF-ECF routines of 069 (claProcessosPAF) that the fiscal menu and the PAF screens hand on
+''' to, behind the licence check (the store's data as it leaves them) on the SQL Server stand-in.
+''' </summary>
+Public Class ProcessosPafTests
+
+    Public Sub New()
+        Ambiente.Prepara()
+        Assert.True((New ClasseFuncoesGerais).ConfiguracaoMrCHEF(True, False))
+    End Sub
+
+    ' J-069-1: the stock table as a file: its E1 header with the store's CNPJ, an E2 line for the
+    ' store's product, the E9 count, signed (EAD) with the store's PAF-ECF key pair
+    <Fact>
+    Public Sub TabelaDeEstoqueEmArquivoAssinado()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 96901; " &
+                          "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade], [Preço Venda], [Imposto], [Tributo]) VALUES (96901, 1, 'TESTE ESTOQUE PAF', 'UN', 7.5, 18, 'T')")
+        ' the store's PAF-ECF key pair, as the program's installation leaves it
+        Dim chave = New Security.Cryptography.RSACryptoServiceProvider(1024).ExportParameters(True)
+        File.WriteAllText("C:/Ms/MisterChefNet/ChavePublicaPAF.txt", BitConverter.ToString(chave.Modulus).Replace("-", ""))
+        File.WriteAllText("C:/Ms/MisterChefNet/ChavePrivadaPAF.txt", BitConverter.ToString(chave.D).Replace("-", ""))
+        File.Delete("C:/Ms/SelleRioNet/TabEstq.txt")
+        Try
+            Dim ok As Boolean
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() ok = New ProcPAF.claProcessosPAF().TabelaEstoqueECF("BEMATECH MP4200", "11222333000181", "110042490114", "1", "LOJA 1 LTDA", Config.ConexaoDados, True, "SP", False, "BE091010100011234567", Config.ConexaoDados, Now.ToString("dd/MM/yyyy"), "1", "1", ""))
+            Assert.True(ok, String.Join(" / ", mensagens))
+            Assert.Contains(mensagens, Function(m) m.Contains("TabEstq.txt) foi gerado"))
+            Dim linhas = File.ReadAllLines("C:/Ms/SelleRioNet/TabEstq.txt")
+            Assert.StartsWith("E111222333000181", linhas(0))
+            Assert.Contains(linhas, Function(l) l.StartsWith("E2") AndAlso l.Contains("TESTE ESTOQUE PAF"))
+            Assert.Contains(linhas, Function(l) l.StartsWith("E9"))
+            Assert.StartsWith("EAD", linhas.Last())
+        Finally
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 96901")
+        End Try
+    End Sub
+
+End Class
