@@ -255,7 +255,7 @@ Public Class FRM_RelatorioComposicoesPAF
 
             If GridView1.DataRowCount <> 0 Then
 
-                FuncoesAuxiliares.ExportaRelatoriosTXT(GridView1, "C:\Ms\MisterChefNet\Relatorios\", "ListagemComposicoes.txt", "Arquivos Texto (*.txt)|*.txt", "C:\Ms\MisterChefNet\TabComposto.txt", False)
+                FuncoesAuxiliares.ExportaRelatoriosTXT(GridView1, "C:\Ms\MisterChefNet\Relatorios\", "ListagemComposicoes.txt", "Arquivos Texto (*.txt)|*.txt", "C:\Ms\SelleRioNet\TabComposto.txt", False)
 
             Else
                 If Not ComVND Then

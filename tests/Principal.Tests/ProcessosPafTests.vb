@@ -38,4 +38,26 @@ Public Class ProcessosPafTests
         End Try
     End Sub
 
+    ' J-069-7: the production-index report of the store (a composed product with its component and
+    ' quantity) and its text file, where the fiscal menu then signs it
+    <Fact>
+    Public Sub IndicesTecnicosDeProducaoEmArquivo()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (96971, 96972); DELETE FROM [Composições] WHERE [Código Composto] = 96971; " &
+                          "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade], [Produto Composto], [Processado]) VALUES (96971, 1, 'TESTE COMPOSTO PAF', 'UN', 1, 0), (96972, 1, 'TESTE INSUMO PAF', 'KG', 0, 0); " &
+                          "INSERT INTO [Composições] ([LOJA], [Código Composto], [Código Composição], [Quantidade]) VALUES (1, 96971, 96972, 0.25)")
+        File.Delete("C:/Ms/SelleRioNet/TabComposto.txt")
+        Try
+            Using relatorio As New ProcPAF.FRM_RelatorioComposicoesPAF With {.ComVND = True}
+                Assert.Empty(Ambiente.FechandoMensagens(Sub()
+                                                             Assert.True(relatorio.FrmCarrega())
+                                                             relatorio.FrmTexto()
+                                                         End Sub))
+            End Using
+            Dim linhas = File.ReadAllLines("C:/Ms/SelleRioNet/TabComposto.txt")
+            Assert.Contains(linhas, Function(l) l.StartsWith("96971" & vbTab & "96972" & vbTab & "TESTE INSUMO PAF" & vbTab & "0,2500"))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (96971, 96972); DELETE FROM [Composições] WHERE [Código Composto] = 96971")
+        End Try
+    End Sub
+
 End Class
