@@ -22,13 +22,17 @@ Public Class AberturaTests
         Config.Licenca_PedidoOnline = False
     End Sub
 
-    ' J-LCH-4, J-LCH-5: accepting starts the daylight-saving helper and the PDV with its mode, with
-    ' the NFC-e, iRestaurante and online orders services it is licensed for (Windows services,
-    ' which this machine has not: their start fails as the code handles it), then fades out
+    ' J-LCH-4, J-LCH-5: accepting starts the print manager (by its path with spaces, unquoted, as
+    ' VB's Shell takes it), the daylight-saving helper and the PDV with its mode, with the NFC-e,
+    ' iRestaurante and online orders services it is licensed for (Windows services, which this
+    ' machine has not: their start fails as the code handles it), then fades out. This is the first
+    ' half of J-LCH-1 (the terms accepted, IniciaSistema); its End, and J-LCH-2's refusal without a
+    ' licence (the Autenticador started, then End), are seen in ./start Principal.
     <Fact>
     Public Sub AceiteIniciaPdvEAuxiliares()
         Dim pdv As String = Programa("C:/Ms/MisterChefNet/PDV/MisterChefNet.exe")
         Dim horario As String = Programa("C:/Ms/SelleRioNet/Uteis/HorarioDeVerao.exe")
+        Dim gerenciador As String = Programa("C:/Ms/SelleRioNet/Uteis/Gerenciador de Impressao.exe")
         Config.Licenca_NFCe = True
         Config.Licenca_iRestaurante = True
         Config.Licenca_PedidoOnline = True
@@ -38,6 +42,7 @@ Public Class AberturaTests
         Assert.True(Espera(pdv))
         Assert.Equal("PDV", File.ReadAllText(pdv).Trim())
         Assert.True(Espera(horario))
+        Assert.True(Espera(gerenciador))
         Assert.True(abertura.Opacity < 0.05)
         abertura.Dispose()
     End Sub
