@@ -5626,7 +5626,7 @@ CREATE TABLE [Produto] (
 [Nº NF] varchar(100) NULL,
 [Data Venda] datetime NULL,
 [Produto] varchar(100) NULL,
-[Garçom] decimal(18,4) NULL,
+[Garçom] int NULL,
 [Vendedor] varchar(100) NULL,
 [Cobrar Serviço] bit NULL DEFAULT 0,
 [Nº Caixa] int NULL,

@@ -1,0 +1,81 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' Manutenção ▸ Exportação ▸ Digitot and Microsiga (J-054-151), behind the licence check: the
+''' period is typed on the period screen the menu item opens, the question answered Yes, and the
+''' files the export writes for the seeded sales of that period are read back.
+''' </summary>
+Public Class ExportacoesTests
+    Implements IDisposable
+
+    Public Sub New()
+        Tela.Retaguarda()
+        Limpa()
+        ' a product the flow meter M7 measures, and one it does not, each sold on two days
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Loja], [Código Produto], [Nome Produto], [Preço Venda], [Integracao Digitot], [Medidor Fluxo Digitot], [Código Referência]) VALUES " &
+                          "(1, 99151101, 'TESTE J151 CHOPP', 12.5, '1', 'M7', '7891510'), (1, 99151102, 'TESTE J151 PORCAO', 30, '0', NULL, '7891511')")
+        For Each dia In {"2019-03-04", "2019-03-05"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Loja], [Código Produto], [Nome Produto], [Nº Cupom], [Data Caixa], [Data Operação], [Data/Hora Venda], [Preço], [Quantidade], [Garçom], [Nº Caixa], [Período], [Composição]) VALUES " &
+                              "(1, 99151101, 'TESTE J151 CHOPP', 151, '" & dia & "', '" & dia & "', '" & dia & " 20:15:00', 12.5, 2, 7, 1, '1', 0), " &
+                              "(1, 99151102, 'TESTE J151 PORCAO', 151, '" & dia & "', '" & dia & "', '" & dia & " 20:15:00', 30, 1, 7, 1, '1', 0)")
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        Tela.Fim()
+    End Sub
+
+    Private Shared Sub Limpa()
+        Ambiente.Consulta("DELETE FROM [Produto] WHERE [Código Produto] IN (99151101, 99151102)")
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (99151101, 99151102)")
+    End Sub
+
+    ''' <summary>The menu item's job, with the period typed on its period screen as the user does.</summary>
+    Private Shared Function Exporta(ByVal menu As Action) As List(Of String)
+        Return Tela.Abre(Of FRM_Periodo)(
+            Sub() menu(),
+            Sub(t)
+                CType(Tela.Membro(t, "txtData1"), Control).Text = "04/03/2019"
+                CType(Tela.Membro(t, "txtData2"), Control).Text = "05/03/2019"
+                Cadastros2Tests.Tecla(t, "txtData2_KeyDown", "txtData2", Keys.Enter)
+            End Sub)
+    End Function
+
+    ' J-054-151 Digitot: the menu of the metered products, and one file a day of what each meter's
+    ' products sold (the quantity and value, and what each makes at the menu price)
+    <Fact>
+    Public Sub DigitotGravaCardapioEArquivoDoDia()
+        Dim pasta = Path.Combine(Ambiente.Pasta, "C:/Ms/SelleRioNet/Dados/Integracao/Digitot")
+        If Directory.Exists(pasta) Then Directory.Delete(pasta, True)
+        Dim mensagens = Exporta(Sub() FuncoesDados.frmDigitot())
+        Assert.Equal("Arquivo de exportação gerado com sucesso !", mensagens.Last())
+        Dim cardapio = File.ReadAllText(Path.Combine(pasta, "Menuitem.txt"))
+        Assert.Contains("99151101;TESTE J151 CHOPP;12.50" & vbCrLf, cardapio)
+        Assert.DoesNotContain("99151102", cardapio)
+        For Each dia In {"20190304.txt", "20190305.txt"}
+            Assert.Equal({"M7;99151101;TESTE J151 CHOPP;2;25.00;2;25.00"}, File.ReadAllLines(Path.Combine(pasta, dia)).Where(Function(l) l <> ""))
+        Next
+    End Sub
+
+    ' J-054-151 Microsiga (model 1): one fixed-width line per sale of the period (its waiter's code
+    ' among them), in a file named after the period's first day
+    <Fact>
+    Public Sub MicrosigaGravaVendasDoPeriodo()
+        Dim arquivo = Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Dados/Integracao/Microsiga/Vendas040319Cx000No0000Per00.txt")
+        If File.Exists(arquivo) Then File.Delete(arquivo)
+        Dim mensagens = Exporta(Sub() FuncoesDados.frmMicrosiga())
+        ' the question and the result only: no field too long for its width (the waiter's code)
+        Assert.Equal(2, mensagens.Count)
+        Assert.Equal("Arquivo de exportação gerado com sucesso !", mensagens.Last())
+        Dim linhas = File.ReadAllLines(arquivo).Where(Function(l) l <> "").ToArray()
+        Assert.Equal(4, linhas.Length)
+        Assert.All(linhas, Sub(l) Assert.Equal(337, l.Length))
+        Assert.StartsWith("0015104/03/201999151101       TESTE J151 CHOPP", linhas(0))
+        Assert.Contains("12.50         000002.000", linhas(0))
+        Assert.StartsWith("0015105/03/201999151102       TESTE J151 PORCAO", linhas(3))
+    End Sub
+
+End Class
