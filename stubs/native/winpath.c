@@ -125,6 +125,9 @@ int unlinkat(int d, const char *p, int f) { char b[4096]; MAP(p, b); REAL(int, u
 int mkdirat(int d, const char *p, mode_t m) { char b[4096]; MAP(p, b); REAL(int, mkdirat, int, const char *, mode_t); return real(d, p_m, m); }
 int utimensat(int d, const char *p, const struct timespec t[2], int f) { char b[4096]; MAP(p, b); REAL(int, utimensat, int, const char *, const struct timespec *, int); return real(d, p_m, t, f); }
 ssize_t readlink(const char *p, char *buf, size_t n) { char b[4096]; MAP(p, b); REAL(ssize_t, readlink, const char *, char *, size_t); return real(p_m, buf, n); }
+/* the program a Windows path names, started through the shell (Process.Start with UseShellExecute),
+   which Mono hands to execve as /Ms/X/x.exe */
+int execve(const char *p, char *const a[], char *const e[]) { char b[4096]; MAP(p, b); REAL(int, execve, const char *, char *const *, char *const *); return real(p_m, a, e); }
 /* FileSystemWatcher: Mono watches a folder through inotify with the path as the code gives it */
 int inotify_add_watch(int fd, const char *p, unsigned int m) { char b[4096]; MAP(p, b); REAL(int, inotify_add_watch, int, const char *, unsigned int); return real(fd, p_m, m); }
 /* The computer's name as the programs see it (Environment.MachineName, which Mono reads here):
