@@ -60,4 +60,18 @@ Public Class ProcessosPafTests
         End Try
     End Sub
 
+    ' J-069-3: the PAF-ECF identification is composed and sent to the ECF as a management report,
+    ' whose first step compares the ECF's serial with the licence record: without one (none ships)
+    ' it is refused there with the library's message and none of its lines reaches the printer
+    <Fact>
+    Public Sub IdentificacaoDoPafParaNaLicencaDoEcf()
+        Dim ok As Boolean = True
+        Dim impresso = Function() If(File.Exists("BemaFI32.txt"), File.ReadAllText("BemaFI32.txt"), "")
+        Dim antes = impresso().Length
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() ok = New ProcPAF.claProcessosPAF().ImprimeIdentificaPAF(Config.ConexaoDados, "BEMATECH MP4200", "SP", False, "BE091010100011234567", Config.ConexaoDados, Now.ToString("dd/MM/yyyy"), "1", "1", "1", "0123456789ABCDEF0123456789ABCDEF"))
+        Assert.False(ok)
+        Assert.Contains(mensagens, Function(m) m.Contains("Arquivo de licença não encontrado"))
+        Assert.DoesNotContain(impresso().Substring(antes).Split(ChrW(10)), Function(l) l.StartsWith("Gerencial|"))
+    End Sub
+
 End Class
