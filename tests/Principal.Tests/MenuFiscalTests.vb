@@ -55,7 +55,7 @@ Public Class MenuFiscalTests
         Return textos
     End Function
 
-    ' J-036-3: Tabela de Produtos, confirmed: the product table of the store is written to its file
+    ' J-036-3, with J-069-2's product table (069's TabelaProdutoECF): Tabela de Produtos, confirmed: the product table of the store is written to its file
     ' with the seeded product, and signed (the EAD line), and the program says where
     <Fact>
     Public Sub TabelaDeProdutosEmArquivo()
