@@ -9,8 +9,7 @@ Imports Xunit
 ''' dedicated TEF it is licensed for. The VPN client and the remote-access application are
 ''' programs recording their start, where the code and the settings name them; the ping is the
 ''' system's (stubs/Ping, as ping.exe in the working folder). 062 and 063 ping the vendor's site
-''' and an outside site by their names, which this machine cannot resolve: ping says so, as on a
-''' till without internet.
+''' and an outside site by their names, outside this machine: not tried here.
 ''' </summary>
 Public Class FuncoesRedeTests
     Implements IDisposable
