@@ -60,20 +60,24 @@ Public Class MenuFiscalTests
     <Fact>
     Public Sub TabelaDeProdutosEmArquivo()
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 93603; " &
-                          "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Texto Fiscal], [Unidade], [Preço Venda], [Imposto], [Tributo], [IAT], [IPPT], [Não Exibir no Cardápio]) VALUES (93603, 1, 'TESTE MENU FISCAL', 'TESTE MENU FISCAL', 'UN', 7.5, 18, 'T', 'A', 'P', 0)")
+                          "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Texto Fiscal], [Unidade], [Preço Venda], [Imposto], [Tributo], [IAT], [IPPT], [Não Exibir no Cardápio]) VALUES (93603, 9360, 'TESTE MENU FISCAL', 'TESTE MENU FISCAL', 'UN', 7.5, 18, 'T', 'A', 'P', 0)")
         File.Delete("C:/Ms/SelleRioNet/TabProd.txt")
         ' the store's PAF-ECF key pair, as the program's installation leaves it
         Dim chave = New Security.Cryptography.RSACryptoServiceProvider(1024).ExportParameters(True)
         File.WriteAllText("C:/Ms/MisterChefNet/ChavePublicaPAF.txt", BitConverter.ToString(chave.Modulus).Replace("-", ""))
         File.WriteAllText("C:/Ms/MisterChefNet/ChavePrivadaPAF.txt", BitConverter.ToString(chave.D).Replace("-", ""))
-        Dim abertura As New frmAbertura
+        Dim abertura As New frmAbertura, lojaAntes = ClasseFuncoesGerais.ConfigLoja
         Try
-            Dim mensagens = Clica(MenuFiscal(abertura), "btnMenuFiscalTabProd_itemClick", "Yes")
+            Dim menu = MenuFiscal(abertura)
+            ' a store of its own, whose only product is the test's
+            ClasseFuncoesGerais.ConfigLoja = "9360"
+            Dim mensagens = Clica(menu, "btnMenuFiscalTabProd_itemClick", "Yes")
             Assert.True(mensagens.Count = 2 AndAlso mensagens(1).Contains("TabProd.txt) foi gerado"), String.Join(" / ", mensagens))
             Dim linhas = File.ReadAllLines("C:/Ms/SelleRioNet/TabProd.txt")
             Assert.Contains(linhas, Function(l) l.StartsWith("P2") AndAlso l.Contains("TESTE MENU FISCAL"))
             Assert.StartsWith("EAD", linhas.Last())
         Finally
+            ClasseFuncoesGerais.ConfigLoja = lojaAntes
             abertura.Dispose()
             Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 93603")
         End Try
