@@ -104,4 +104,26 @@ Public Class MenuFiscalTests
         End Try
     End Sub
 
+    ' J-036-6: Vendas do Período (Convênio 57/95), for a day: the period's Sintegra file is written,
+    ' from its header (record 10, with the day) to its totals (record 90), and the program says where
+    <Fact>
+    Public Sub VendasDoPeriodoEmArquivoSintegra()
+        Dim abertura As New frmAbertura, estadoAntes = Config.ConfigEstado
+        Try
+            Dim menu = MenuFiscal(abertura)
+            ' the licence's state, as a passed licence check leaves it
+            Config.ConfigEstado = "SP"
+            Dim mensagens = Clica(menu, "btnMenuFiscalVendasDoPeriodoConvenio5795_itemClick", "OK", "06/03/2026")
+            Dim gerado = mensagens.Select(Function(m) Text.RegularExpressions.Regex.Match(m, "O arquivo \((.*)\) foi gerado")).FirstOrDefault(Function(m) m.Success)
+            Assert.True(gerado IsNot Nothing, String.Join(" / ", mensagens))
+            Dim linhas = File.ReadAllLines(gerado.Groups(1).Value).Where(Function(l) l <> "" AndAlso Not l.StartsWith("EAD")).ToArray()
+            Assert.StartsWith("10", linhas.First())
+            Assert.Contains("2026030620260306", linhas.First())
+            Assert.StartsWith("90", linhas.Last())
+        Finally
+            Config.ConfigEstado = estadoAntes
+            abertura.Dispose()
+        End Try
+    End Sub
+
 End Class
