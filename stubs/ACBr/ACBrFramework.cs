@@ -1,8 +1,10 @@
 // Stands in for ACBrFramework (the .NET wrapper of the ACBr fiscal printer library): a plain
 // fiscal printer with no device behind it. It keeps the counters a printer keeps (COO, CCF, CRZ,
 // CRO, subtotal, grand total) and writes each receipt it is sent to the text file named by
-// Device.Porta (ECF.txt when no port is set) in the working folder. It has no payment methods
-// or management reports programmed, as a printer fresh from the factory.
+// Device.Porta (ECF.txt when no port is set) in the working folder. Its memory (serial, state,
+// counters, totals, payment methods) lasts in <Porta>.ecf there (ECF.ecf), read when it is
+// switched on, so each new printer object finds the same printer. Fresh from the factory it has
+// the one payment method "Dinheiro" and no management reports programmed.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -80,7 +82,38 @@ namespace ACBrFramework.ECF
         public List<RelatorioGerencial> RelatoriosGerenciais { get; } = new List<RelatorioGerencial>();
         public DadosReducaoZ DadosReducaoZClass { get; private set; } = new DadosReducaoZ();
 
-        public void Ativar() { Ativo = true; }
+        private static readonly System.Globalization.CultureInfo Inv = System.Globalization.CultureInfo.InvariantCulture;
+        private string Memoria { get { return (String.IsNullOrEmpty(Device.Porta) ? "ECF" : Device.Porta) + ".ecf"; } }
+
+        public void Ativar()
+        {
+            NumSerie = "AC0000000000000001"; _coo = 0; _ccf = 0; _crz = 0; _cro = 1; _vendaDia = 0;
+            FormasPagamento.Clear();
+            FormasPagamento.Add(new FormaPagamento { Indice = "01", Descricao = "Dinheiro" });
+            if (File.Exists(Memoria))
+            {
+                string[] m = File.ReadAllLines(Memoria);
+                NumSerie = m[0]; Estado = (EstadoECF)Enum.Parse(typeof(EstadoECF), m[1]);
+                _coo = int.Parse(m[2]); _ccf = int.Parse(m[3]); _crz = int.Parse(m[4]); _cro = int.Parse(m[5]);
+                SubTotal = decimal.Parse(m[6], Inv); GrandeTotal = decimal.Parse(m[7], Inv); _vendaDia = decimal.Parse(m[8], Inv);
+                FormasPagamento.Clear();
+                for (int i = 9; i < m.Length; i++)
+                {
+                    string[] f = m[i].Split('|');
+                    FormasPagamento.Add(new FormaPagamento { Indice = f[0], Descricao = f[1], PermiteVinculado = f[2] == "S" });
+                }
+            }
+            Ativo = true;
+        }
+
+        private void Salvar()
+        {
+            var m = new List<string> { NumSerie, Estado.ToString(), _coo.ToString(), _ccf.ToString(), _crz.ToString(), _cro.ToString(),
+                SubTotal.ToString(Inv), GrandeTotal.ToString(Inv), _vendaDia.ToString(Inv) };
+            foreach (FormaPagamento f in FormasPagamento) m.Add(f.Indice + "|" + f.Descricao + "|" + (f.PermiteVinculado ? "S" : "N"));
+            File.WriteAllLines(Memoria, m);
+        }
+
         public void Desativar() { Ativo = false; }
 
         private void Imprimir(params string[] linhas)
@@ -101,6 +134,7 @@ namespace ACBrFramework.ECF
             SubTotal = 0;
             Imprimir("COO:" + NumCOO + " CCF:" + NumCCF, cpfCnpj, nome, endereco);
             Estado = EstadoECF.Venda;
+            Salvar();
         }
 
         public void VendeItem(string codigo, string descricao, string aliquota, decimal qtd, decimal valorUnitario, decimal valorDesconto, string unidade, string tipoDescontoAcrescimo, string descontoAcrescimo)
@@ -110,6 +144,7 @@ namespace ACBrFramework.ECF
             valor += descontoAcrescimo == "A" ? ajuste : -ajuste;
             SubTotal += valor;
             Imprimir(String.Format("{0} {1} {2} {3:0.000}{4} x {5:0.00} = {6:0.00}", codigo, descricao, aliquota, qtd, unidade, valorUnitario, valor));
+            Salvar();
         }
 
         public void CancelaItemVendido(int numItem)
@@ -122,6 +157,7 @@ namespace ACBrFramework.ECF
             SubTotal += descontoAcrescimo;
             Imprimir(String.Format("SUBTOTAL {0:0.00}", SubTotal));
             Estado = EstadoECF.Pagamento;
+            Salvar();
         }
 
         public void EfetuaPagamento(string codFormaPagto, decimal valor, string observacao)
@@ -135,12 +171,14 @@ namespace ACBrFramework.ECF
             GrandeTotal += SubTotal;
             _vendaDia += SubTotal;
             Estado = EstadoECF.Livre;
+            Salvar();
         }
 
         public void CancelaCupom()
         {
             Imprimir("CUPOM " + NumCOO + " CANCELADO");
             Estado = EstadoECF.Livre;
+            Salvar();
         }
 
         public void AbreCupomVinculado(string coo, string codFormaPagto, decimal valor)
@@ -148,6 +186,7 @@ namespace ACBrFramework.ECF
             _coo++;
             Imprimir(String.Format("COMPROVANTE VINCULADO AO COO {0} {1} {2:0.00}", coo, codFormaPagto, valor));
             Estado = EstadoECF.Relatorio;
+            Salvar();
         }
 
         public void LinhaCupomVinculado(string[] linhas) { Imprimir(linhas); }
@@ -156,11 +195,13 @@ namespace ACBrFramework.ECF
         {
             _coo++;
             for (int i = 0; i < vias; i++) Imprimir(linhas.ToArray());
+            Salvar();
         }
 
         public void FechaRelatorio()
         {
             Estado = EstadoECF.Livre;
+            Salvar();
         }
 
         public void CortaPapel(bool corteParcial) { Imprimir(new string('-', 40)); }

@@ -73,6 +73,20 @@ Public Class GerenciadorTests
             Assert.Equal("SUCO DE UVA", item.TextoFiscal)
             Assert.Equal(2D, item.Quantidade)
             Assert.Equal(6.5D, item.Preco)
+
+            ' J-010-1: the manager prints it (GECF_BLL.ImprimirVenda, EcfBLL.Vender) on the ACBr
+            ' printer, behind the ECF's auxiliary file and number as the start-up checks leave them
+            ' and the state the licence record names
+            ClassesMisterChefNet.Configuracoes.Config.ConfigEstado = "SP"
+            ClassesMisterChefNet.Configuracoes.Config.Config_Perifericos_Numero_ECF = "001"
+            Directory.CreateDirectory(Path.GetDirectoryName(ClassesMisterChefNet.Configuracoes.Config.arqECFseg.Replace("\", "/")))
+            File.WriteAllText(ClassesMisterChefNet.Configuracoes.Config.arqECFseg, "")
+            Call New Model.ArquivoAuxiliarEcf With {.NumSerie = "AC0000000000000001", .GrandeTotal = "0", .MD5 = "0"}.RecomporArquivoAuxiliar()
+            Call New BLL.GECF_BLL(cls).ImprimirVenda()
+            Dim cupom = File.ReadAllText(Directory.GetFiles(".", "*.txt").Single(Function(f) File.ReadAllText(f).Contains("SUCO DE UVA")))
+            Assert.Contains("70441 SUCO DE UVA 18,0000 2,000UN x 6,50 = 13,00", cupom)
+            Assert.Contains("PAGAMENTO 01 13,00", cupom)
+            Assert.Empty(dal.GetComandos())
         Finally
             Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = -7044; DELETE FROM [Estoque] WHERE [Código Produto] = 70441; " &
                               "DELETE FROM [G-ECF Comandos] WHERE [Nsu] = " & nsu & "; DELETE FROM [G-ECF Pagamentos] WHERE [Nsu] = " & nsu & "; DELETE FROM [G-ECF Dados] WHERE [Nsu] = " & nsu & "; DELETE FROM [GECFCartoes] WHERE [NSU] = " & nsu)
