@@ -276,8 +276,8 @@ CREATE PROCEDURE [Pagamento_Seleciona_Produtos]
 AS
 -- the items of an account being paid (a counter sale's, @Balcao 1, stand under its number as a
 -- table's do: a plain counter sale has no counter coupon number), with
--- the product's tax data of the store, for the receipt and the spreading of discounts and
--- surcharges; the columns the spreading fills start at 0
+-- the product's tax data of the store (and the taxes' approximate share), for the receipt (the
+-- SAT CF-e's items) and the spreading of discounts and surcharges; the columns the spreading fills start at 0
 SELECT M.[Código Produto], M.[Nome Produto], M.[Operador], M.[Quantidade], ISNULL(M.[Unidade], E.[Unidade]) AS [Unidade],
 E.[Grupo], E.[Subgrupo] AS [SubGrupo], M.[Preço], M.[Preço] AS [PRECO_ITEM], E.[Fornecedor], M.[Composição], M.[Observação],
 M.[Garçom], M.[Contador Inteiros], M.[Local Impressão], M.[Cobrar Serviço], M.[Hora], M.[Terminal], M.[Código Cliente],
@@ -297,6 +297,10 @@ M.[Preço] AS [ValorUnitario], M.[Quantidade] * M.[Preço] AS [ValorLiquido],
 CAST(0 AS decimal(18,4)) AS [BaseCalculoICMS], CAST(0 AS decimal(18,4)) AS [ValorICMS], CAST(0 AS decimal(18,4)) AS [BaseCalculoPIS],
 CAST(0 AS decimal(18,4)) AS [ValorPIS], CAST(0 AS decimal(18,4)) AS [BaseCalculoCOFINS], CAST(0 AS decimal(18,4)) AS [ValorCOFINS],
 M.[Mesa Original], M.[Data Movimento ECF], M.[GuidNfe], M.[OfertaFidelidadeWeb], M.[CodigoAgenteTuristico], E.[ProdutoHappyHour],
+M.[Preço Original], CAST(E.[COD_NCM] AS varchar(8)) AS [COD_NCM], ISNULL(E.[CSOSN], 0) AS [EhCSOSN], E.[CodServicoAbrasf], E.[IndicadorNaturezaOperacaoISSQN], E.[IndicadorIncentivoFiscal],
+ISNULL(E.[ValorTributosFederais], 0) AS [ValorTributosFederais], ISNULL(E.[ValorTributosEstaduais], 0) AS [ValorTributosEstaduais],
+ISNULL(E.[ValorTributosMunicipais], 0) AS [ValorTributosMunicipais], E.[Fonte], E.[Chave], ISNULL(M.[descontoSocioTorcedor], 0) AS [descontoSocioTorcedor],
+ISNULL(M.[Valor Desconto], 0) AS [valorDesconto], CAST(0 AS decimal(18,4)) AS [AcrescimoRateado], CAST(0 AS decimal(18,4)) AS [DescontoRateado],
 ROW_NUMBER() OVER (ORDER BY M.[Contador Unico]) AS [numeroItem]
 FROM [Movimentação] M LEFT JOIN [Estoque] E ON E.[Código Produto] = M.[Código Produto] AND E.[Loja] = @Loja
 WHERE M.[MESA] = @Mesa AND ISNULL(M.[ItemCancelado], 0) = 0
