@@ -89,7 +89,8 @@ Public Class GerenciadorTests
             Assert.Empty(dal.GetComandos())
         Finally
             Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = -7044; DELETE FROM [Estoque] WHERE [Código Produto] = 70441; " &
-                              "DELETE FROM [G-ECF Comandos] WHERE [Nsu] = " & nsu & "; DELETE FROM [G-ECF Pagamentos] WHERE [Nsu] = " & nsu & "; DELETE FROM [G-ECF Dados] WHERE [Nsu] = " & nsu & "; DELETE FROM [GECFCartoes] WHERE [NSU] = " & nsu)
+                              "DELETE FROM [G-ECF Comandos] WHERE [Nsu] = " & nsu & "; DELETE FROM [G-ECF Pagamentos] WHERE [Nsu] = " & nsu & "; DELETE FROM [G-ECF Dados] WHERE [Nsu] = " & nsu & "; DELETE FROM [GECFCartoes] WHERE [NSU] = " & nsu & "; " &
+                              "DELETE FROM [G-ECF Realizados] WHERE [Serie ECF] = 'AC0000000000000001'; DELETE FROM [ECF Log Local] WHERE [Nº Serie ECF] = 'AC0000000000000001'; DELETE FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = 'AC0000000000000001'")
         End Try
     End Sub
 

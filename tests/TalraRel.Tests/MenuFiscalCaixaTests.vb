@@ -24,6 +24,7 @@ Public Class MenuFiscalCaixaTests
     Public Sub MovimentoPorEcfEmArquivo()
         Ambiente.Consulta("DELETE FROM [ECFs] WHERE [Numero ECF] = 36; INSERT INTO [ECFs] ([Numero ECF], [SERIE ECF], [modelo ecf], [marca ecf], [tipo ecf], [versao do sb], [DATA/HORA INSTALACAO SB], [Cnpj], [IE], [Nº Caixa]) VALUES (36, 'BE091010100036000004', 'MP-4000 TH FI', 'BEMATECH', 'ECF-IF', '01.00.02', '2026-01-05 10:00', '11222333000181', '123456789', 1)")
         ' the PAF-ECF's developer row, as the launcher's start writes it
+        Dim semPaf = CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [CAD_PAFECF]").Rows(0)(0)) = 0
         ComCLS.GravaDadosPAFECF("0123456789ABCDEF0123456789ABCDEF")
         Dim pasta = "C:/Ms/SelleRioNet/PAF"
         If Directory.Exists(pasta) Then Directory.Delete(pasta, True)
@@ -58,7 +59,7 @@ Public Class MenuFiscalCaixaTests
             menu.GetType().GetMethod("btnMenuFiscalMovimentoECF_itemClick", Flags).Invoke(menu, {Nothing, EventArgs.Empty})
         Finally
             relogio.Dispose()
-            Ambiente.Consulta("DELETE FROM [ECFs] WHERE [Numero ECF] = 36")
+            Ambiente.Consulta("DELETE FROM [ECFs] WHERE [Numero ECF] = 36" & If(semPaf, "; DELETE FROM [CAD_PAFECF]", ""))
         End Try
         Assert.True(Directory.Exists(pasta), String.Join(" / ", mensagens))
         Dim linhas = File.ReadAllLines(Directory.GetFiles(pasta).Single())
