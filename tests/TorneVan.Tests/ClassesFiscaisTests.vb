@@ -187,4 +187,31 @@ Public Class ClassesFiscaisTests
         End Try
     End Sub
 
+
+    ' J-063-14: the PAF-ECF sales file of a period for one ECF (R01 from the ECF and the PAF's
+    ' register, R04 a fiscal receipt of the ECF's log, R05 its item from the till's log), written under C:\Ms\SelleRioNet\PAF
+    <Fact>
+    Public Sub J063_14_ArquivoDeVendasDoPeriodo()
+        Const Serie As String = "BE0914TESTE063140"
+        Dim limpa = Sub() Ambiente.Consulta("DELETE FROM [ECFs] WHERE [Serie ECF] = '" & Serie & "'; DELETE FROM [CAD_PAFECF]; DELETE FROM [ECF Log] WHERE [Nº Serie ECF] = '" & Serie & "'; DELETE FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = '" & Serie & "'")
+        limpa()
+        Ambiente.Consulta("INSERT INTO [ECFs] ([Serie ECF], [Numero ECF], [Nº Caixa], [Modelo ECF], [Marca ECF], [Tipo ECF], [Versao do SB], [DATA/HORA INSTALACAO SB], [MFAdicional], [NumeroOrdemUsuario], [Cnpj], [IE]) VALUES ('" & Serie & "', 1, 63, 'MP-4000 TH FI', 'BEMATECH', 'ECF-IF', '01.00.01', '2026-01-02 10:00', '', 1, '11222333000181', '111111111111'); " &
+                          "INSERT INTO [CAD_PAFECF] ([NomeComercial], [CNPJ], [MD5PrincipalExe]) VALUES ('DESENVOLVEDORA TESTE', '11222333000181', 'ABC'); " &
+                          "INSERT INTO [ECF Log] ([Nº Serie ECF], [Nº ECF], [nº caixa], [Nº Loja], [coo], [CCF], [DATA MOVIMENTO], [Data/Hora Emissao], [cupom fiscal], [PED], [cnfm], [Cancelado], [SUBTOTAL DOCUMENTO], [DESCONTO SUBTOTAL], [Tipo Desconto], [Acrescimo Subtotal], [Tipo Acrescimo], [Total Documento], [Cancelamento Acrescimo], [Ordem Aplicacao Desconto/Acrescimo], [Nome Adquirente], [CPF/CNPJ], [GNF], [Dinheiro], [Cheque], [Cartao], [Ticket], [Contra Vale], [Assinada], [Cortesia]) VALUES ('" & Serie & "', 1, '63', 1, 1234, 56, '2026-11-10', '2026-11-10 12:00', 1, 0, 0, 'N', 9, 0, 'V', 0, 'V', 9, 0, 'D', '', '', 0, 9, 0, 0, 0, 0, 0, 0); " &
+                          "INSERT INTO [ECF Item Log Local] ([Nº Serie ECF], [Nº ECF], [Nº Caixa], [Nº Loja], [COO], [CCF], [Data Movimento], [Cupom Fiscal], [Numero Item], [Código Item], [Nome Item], [Quantidade], [Unidade], [Valor Unitario], [Desconto], [Acrescimo], [Valor Liquido], [Aliquota], [Tributo], [Cancelado], [Quantidade Cancelada], [Valor Cancelado], [Cancelamento Acrescimo], [Decimal Quantidade], [Decimal Valor]) VALUES ('" & Serie & "', 1, 63, 1, 1234, 56, '2026-11-10', 1, 1, 123, 'REFRIGERANTE LATA', 2, 'UN', 4.5, 0, 0, 9, 18, 'T', 'N', 0, 0, 0, 2, 2)")
+        Dim pasta = "C:/Ms/SelleRioNet/PAF"
+        If Directory.Exists(pasta) Then Directory.Delete(pasta, True)
+        Try
+            Dim gerou As Boolean
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() gerou = ecf.ArquivoVendaECF(Serie, "1", "01/11/2026", "30/11/2026", "1", Config.ConexaoDados, Config.ConexaoDados, False, "63"))
+            Assert.True(gerou, String.Join(" | ", mensagens))
+            Dim linhas = File.ReadAllLines(Directory.GetFiles(pasta).Single())
+            Assert.StartsWith("R01" & Serie, linhas(0))
+            Assert.Contains(linhas, Function(l) l.StartsWith("R04" & Serie) AndAlso l.Contains("001234"))
+            Assert.Contains(linhas, Function(l) l.StartsWith("R05" & Serie) AndAlso l.Contains("REFRIGERANTE LATA"))
+        Finally
+            limpa()
+        End Try
+    End Sub
+
 End Class
