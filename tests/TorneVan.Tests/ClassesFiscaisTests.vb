@@ -187,13 +187,12 @@ Public Class ClassesFiscaisTests
         End Try
     End Sub
 
-
     ' J-063-14: the PAF-ECF sales file of a period for one ECF (R01 from the ECF and the PAF's
     ' register, R04 a fiscal receipt of the ECF's log, R05 its item from the till's log), written under C:\Ms\SelleRioNet\PAF
     <Fact>
     Public Sub J063_14_ArquivoDeVendasDoPeriodo()
         Const Serie As String = "BE0914TESTE063140"
-        Dim limpa = Sub() Ambiente.Consulta("DELETE FROM [ECFs] WHERE [Serie ECF] = '" & Serie & "'; DELETE FROM [CAD_PAFECF]; DELETE FROM [ECF Log] WHERE [Nº Serie ECF] = '" & Serie & "'; DELETE FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = '" & Serie & "'")
+        Dim limpa = Sub() Ambiente.Consulta("DELETE FROM [ECFs] WHERE [Serie ECF] = '" & Serie & "'; DELETE FROM [CAD_PAFECF] WHERE [NomeComercial] = 'DESENVOLVEDORA TESTE'; DELETE FROM [ECF Log] WHERE [Nº Serie ECF] = '" & Serie & "'; DELETE FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = '" & Serie & "'")
         limpa()
         Ambiente.Consulta("INSERT INTO [ECFs] ([Serie ECF], [Numero ECF], [Nº Caixa], [Modelo ECF], [Marca ECF], [Tipo ECF], [Versao do SB], [DATA/HORA INSTALACAO SB], [MFAdicional], [NumeroOrdemUsuario], [Cnpj], [IE]) VALUES ('" & Serie & "', 1, 63, 'MP-4000 TH FI', 'BEMATECH', 'ECF-IF', '01.00.01', '2026-01-02 10:00', '', 1, '11222333000181', '111111111111'); " &
                           "INSERT INTO [CAD_PAFECF] ([NomeComercial], [CNPJ], [MD5PrincipalExe]) VALUES ('DESENVOLVEDORA TESTE', '11222333000181', 'ABC'); " &
