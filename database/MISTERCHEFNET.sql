@@ -2837,7 +2837,6 @@ CREATE TABLE [ECF Log] (
 [codigo_fornecedor] int NULL,
 [loja_cliente] varchar(100) NULL,
 [Nat_OP] varchar(100) NULL,
-[CancelamentoAcrescimo] decimal(18,4) NULL,
 [CDC] varchar(100) NULL,
 [DataCaixa] datetime NULL,
 [flgRateioRealizado] varchar(100) NULL,
@@ -2846,23 +2845,23 @@ CREATE TABLE [ECF Log] (
 [GRG] varchar(20) NULL,
 [Justificativa_Cancelamento] varchar(100) NULL,
 [NFechamento] varchar(100) NULL,
-[NomeAdquirente] varchar(100) NULL,
+[Nome Adquirente] varchar(100) NULL,
 [nomeSetorVenda] varchar(100) NULL,
-[OrdemAplicacaoDesconto_Acrescimo] varchar(10) NULL,
+[Ordem Aplicacao Desconto/Acrescimo] varchar(10) NULL,
 [Período] varchar(100) NULL,
 [Sangria] decimal(18,4) NULL,
 [SimboloReferente] varchar(100) NULL,
 [TaxaServico] decimal(18,4) NULL,
 [Tipo_Emissao] int NULL,
-[TipoAcrescimo] varchar(10) NULL,
-[TipoDesconto] varchar(10) NULL,
+[Tipo Acrescimo] varchar(10) NULL,
+[Tipo Desconto] varchar(10) NULL,
 [Tipo_Destinatario] int NULL,
 [Loja_Destinatario] varchar(100) NULL,
 [Dinheiro] decimal(18,4) NULL,
 [Cheque] decimal(18,4) NULL,
 [Cartao] decimal(18,4) NULL,
 [Ticket] decimal(18,4) NULL,
-[ContraVale] varchar(100) NULL,
+[Contra Vale] varchar(100) NULL,
 [Assinada] varchar(100) NULL,
 [Cortesia] varchar(100) NULL,
 [InfoComplementar] text NULL,
@@ -2957,7 +2956,6 @@ CREATE TABLE [ECF Log Local] (
 [codigo_fornecedor] int NULL,
 [loja_cliente] varchar(100) NULL,
 [Nat_OP] varchar(100) NULL,
-[CancelamentoAcrescimo] decimal(18,4) NULL,
 [CDC] varchar(100) NULL,
 [DataCaixa] datetime NULL,
 [flgRateioRealizado] varchar(100) NULL,
@@ -2966,23 +2964,23 @@ CREATE TABLE [ECF Log Local] (
 [GRG] varchar(20) NULL,
 [Justificativa_Cancelamento] varchar(100) NULL,
 [NFechamento] varchar(100) NULL,
-[NomeAdquirente] varchar(100) NULL,
+[Nome Adquirente] varchar(100) NULL,
 [nomeSetorVenda] varchar(100) NULL,
-[OrdemAplicacaoDesconto_Acrescimo] varchar(10) NULL,
+[Ordem Aplicacao Desconto/Acrescimo] varchar(10) NULL,
 [Período] varchar(100) NULL,
 [Sangria] decimal(18,4) NULL,
 [SimboloReferente] varchar(100) NULL,
 [TaxaServico] decimal(18,4) NULL,
 [Tipo_Emissao] int NULL,
-[TipoAcrescimo] varchar(10) NULL,
-[TipoDesconto] varchar(10) NULL,
+[Tipo Acrescimo] varchar(10) NULL,
+[Tipo Desconto] varchar(10) NULL,
 [Tipo_Destinatario] int NULL,
 [Loja_Destinatario] varchar(100) NULL,
 [Dinheiro] decimal(18,4) NULL,
 [Cheque] decimal(18,4) NULL,
 [Cartao] decimal(18,4) NULL,
 [Ticket] decimal(18,4) NULL,
-[ContraVale] varchar(100) NULL,
+[Contra Vale] varchar(100) NULL,
 [Assinada] varchar(100) NULL,
 [Cortesia] varchar(100) NULL,
 [InfoComplementar] text NULL,
@@ -10063,7 +10061,7 @@ CREATE PROCEDURE [ECF_Log_Insert]
 AS
 -- the till's log of one fiscal document (ECF receipt, NFC-e, SAT, NF-e), in 012's logECF order; moved to [ECF Log] at the register's closing
 -- unused: @ProtocoloVazio (always sent empty; the authorization protocol comes in @ProtocoloSefaz)
-INSERT INTO [ECF Log Local] ([Nº Serie ECF], [CCF], [coo], [Data/Hora Emissao], [SUBTOTAL DOCUMENTO], [DESCONTO SUBTOTAL], [TipoDesconto], [Acrescimo Subtotal], [TipoAcrescimo], [Total Documento], [Cancelado], [CancelamentoAcrescimo], [OrdemAplicacaoDesconto_Acrescimo], [NomeAdquirente], [CPF/CNPJ], [cupom fiscal], [DATA MOVIMENTO], [nº caixa], [Nº Loja], [Nº ECF], [GNF], [GRG], [CDC], [SimboloReferente], [Sangria], [Suprimento], [Dinheiro], [Cheque], [Cartao], [Ticket], [ContraVale], [Assinada], [Cortesia], [PED], [cnfm], [Emitido], [nf-e], [codigo_cliente], [loja_cliente], [chave_nfe], [DataCaixa], [Data Caixa], [Período], [num_cupom], [Num_Serie_NF], [Nat_OP], [InfoComplementar], [Tipo_Emissao], [Gravar em moviment], [nomeSetorVenda], [TaxaServico], [GuidNFe], [TipoNota], [NFCe], [GuidVenda], [flgRateioRealizado], [Protocolo_NFe], [statusnfce], [SAT], [chaveCFe], [Frete], [Loja])
+INSERT INTO [ECF Log Local] ([Nº Serie ECF], [CCF], [coo], [Data/Hora Emissao], [SUBTOTAL DOCUMENTO], [DESCONTO SUBTOTAL], [Tipo Desconto], [Acrescimo Subtotal], [Tipo Acrescimo], [Total Documento], [Cancelado], [Cancelamento Acrescimo], [Ordem Aplicacao Desconto/Acrescimo], [Nome Adquirente], [CPF/CNPJ], [cupom fiscal], [DATA MOVIMENTO], [nº caixa], [Nº Loja], [Nº ECF], [GNF], [GRG], [CDC], [SimboloReferente], [Sangria], [Suprimento], [Dinheiro], [Cheque], [Cartao], [Ticket], [Contra Vale], [Assinada], [Cortesia], [PED], [cnfm], [Emitido], [nf-e], [codigo_cliente], [loja_cliente], [chave_nfe], [DataCaixa], [Data Caixa], [Período], [num_cupom], [Num_Serie_NF], [Nat_OP], [InfoComplementar], [Tipo_Emissao], [Gravar em moviment], [nomeSetorVenda], [TaxaServico], [GuidNFe], [TipoNota], [NFCe], [GuidVenda], [flgRateioRealizado], [Protocolo_NFe], [statusnfce], [SAT], [chaveCFe], [Frete], [Loja])
 VALUES (@Nº_Serie_ECF, @CCF, @coo, @hrEmissao, @SUBTOTAL_DOCUMENTO, @DESCONTO_SUBTOTAL, @TipoDesconto, @Acrescimo_Subtotal, @TipoAcrescimo, @Total_Documento, @Cancelado, @Cancelamento_Acrescimo, @OrdemAplicacao, @NomeAdquirente, @CPF_CNPJ, @cupom_fiscal, @ConfigDiaECF, @arzCaixa, @arzLoja, @NumeroECF, @GNF, @GRG, @CDC, @SimboloReferente, @Sangria, @Suprimento, @Dinheiro, @Cheque, @Cartao, @Ticket, @ContraVale, @Pendura, @Cortesia, @PED, @CNFM, @Emitido, @NFe, @codigo_cliente, @loja_cliente, @chave_nfe, @DataCaixa, @DataCaixa, @Periodo, @num_cupom, @Num_Serie_NF, @Nat_Op, @InfoComplementar, @TipoEmissao, @GravarEmMoviment, @nomeSetorVenda, @TaxaServico, @GuidNFe, @TipoNota, @NFCe, @GuidVenda, @RateioRealizado, @ProtocoloSefaz, @StatusNFCe, @SAT, @ChaveCFe, @Frete, @arzLoja)
 GO
 CREATE PROCEDURE [ECF_Log_Item_Insert]
@@ -13530,7 +13528,7 @@ CREATE PROCEDURE [P_Inserir_EcfLogLocal]
 @Cortesia decimal(18,4) = NULL,
 @GuidVenda varchar(50) = NULL
 AS
-INSERT INTO [ECF Log Local] ([Acrescimo Subtotal], [BCICMS], [Frete], [DESCONTO SUBTOTAL], [Cod_Inf_Compl], [Desc_Obs_Vinculada], [codigo_cliente], [codigo_fornecedor], [CPF/CNPJ], [loja_cliente], [Nat_OP], [coo], [Num_Serie_NF], [Cancelado], [CancelamentoAcrescimo], [CCF], [CDC], [chave_nfe], [cnfm], [cupom fiscal], [DataCaixa], [DATA MOVIMENTO], [Data/Hora Emissao], [Emitido], [flgRateioRealizado], [GNF], [GravaremMoviment], [GRG], [GuidNFe], [Justificativa_Cancelamento], [nf-e], [nº caixa], [Nº ECF], [NFechamento], [Nº Loja], [Nº Serie ECF], [NomeAdquirente], [nomeSetorVenda], [num_cupom], [OrdemAplicacaoDesconto_Acrescimo], [PED], [Período], [Protocolo_NFe], [Seguro], [Sangria], [SimboloReferente], [SUBTOTAL DOCUMENTO], [Suprimento], [TaxaServico], [Tipo_Emissao], [TipoAcrescimo], [TipoDesconto], [TipoNota], [Total Documento], [ValorCOFINS], [ValorICMS], [ValorPIS], [Tipo_Destinatario], [Loja_Destinatario], [Dinheiro], [Cheque], [Cartao], [Ticket], [ContraVale], [Assinada], [Cortesia], [GuidVenda]) VALUES (@AcrescimoSubtotal, @BCICMS, @Frete, @DescontoSubtotal, @Cod_Inf_Compl, @Desc_Obs_Vinculada, @codigo_cliente, @codigo_fornecedor, @CPF_CNPJ, @loja_cliente, @Nat_OP, @COO, @Num_Serie_NF, @Cancelado, @CancelamentoAcrescimo, @CCF, @CDC, @chave_nfe, @CNFM, @CupomFiscal, @DataCaixa, @DataMovimento, @Data_HoraEmissao, @Emitido, @flgRateioRealizado, @GNF, @GravaremMoviment, @GRG, @GuidNfe, @Justificativa_Cancelamento, @NFe, @NCaixa, @NECF, @NFechamento, @NLoja, @NSerieECF, @NomeAdquirente, @nomeSetorVenda, @Num_Cupom, @OrdemAplicacaoDesconto_Acrescimo, @PED, @Período, @Protocolo_NFe, @Seguro, @Sangria, @SimboloReferente, @SubtotalDocumento, @Suprimento, @TaxaServico, @Tipo_Emissao, @TipoAcrescimo, @TipoDesconto, @TipoNota, @TotalDocumento, @ValorCOFINS, @ValorICMS, @ValorPIS, @Tipo_Destinatario, @Loja_Destinatario, @Dinheiro, @Cheque, @Cartao, @Ticket, @ContraVale, @Assinada, @Cortesia, @GuidVenda)
+INSERT INTO [ECF Log Local] ([Acrescimo Subtotal], [BCICMS], [Frete], [DESCONTO SUBTOTAL], [Cod_Inf_Compl], [Desc_Obs_Vinculada], [codigo_cliente], [codigo_fornecedor], [CPF/CNPJ], [loja_cliente], [Nat_OP], [coo], [Num_Serie_NF], [Cancelado], [Cancelamento Acrescimo], [CCF], [CDC], [chave_nfe], [cnfm], [cupom fiscal], [DataCaixa], [DATA MOVIMENTO], [Data/Hora Emissao], [Emitido], [flgRateioRealizado], [GNF], [GravaremMoviment], [GRG], [GuidNFe], [Justificativa_Cancelamento], [nf-e], [nº caixa], [Nº ECF], [NFechamento], [Nº Loja], [Nº Serie ECF], [Nome Adquirente], [nomeSetorVenda], [num_cupom], [Ordem Aplicacao Desconto/Acrescimo], [PED], [Período], [Protocolo_NFe], [Seguro], [Sangria], [SimboloReferente], [SUBTOTAL DOCUMENTO], [Suprimento], [TaxaServico], [Tipo_Emissao], [Tipo Acrescimo], [Tipo Desconto], [TipoNota], [Total Documento], [ValorCOFINS], [ValorICMS], [ValorPIS], [Tipo_Destinatario], [Loja_Destinatario], [Dinheiro], [Cheque], [Cartao], [Ticket], [Contra Vale], [Assinada], [Cortesia], [GuidVenda]) VALUES (@AcrescimoSubtotal, @BCICMS, @Frete, @DescontoSubtotal, @Cod_Inf_Compl, @Desc_Obs_Vinculada, @codigo_cliente, @codigo_fornecedor, @CPF_CNPJ, @loja_cliente, @Nat_OP, @COO, @Num_Serie_NF, @Cancelado, @CancelamentoAcrescimo, @CCF, @CDC, @chave_nfe, @CNFM, @CupomFiscal, @DataCaixa, @DataMovimento, @Data_HoraEmissao, @Emitido, @flgRateioRealizado, @GNF, @GravaremMoviment, @GRG, @GuidNfe, @Justificativa_Cancelamento, @NFe, @NCaixa, @NECF, @NFechamento, @NLoja, @NSerieECF, @NomeAdquirente, @nomeSetorVenda, @Num_Cupom, @OrdemAplicacaoDesconto_Acrescimo, @PED, @Período, @Protocolo_NFe, @Seguro, @Sangria, @SimboloReferente, @SubtotalDocumento, @Suprimento, @TaxaServico, @Tipo_Emissao, @TipoAcrescimo, @TipoDesconto, @TipoNota, @TotalDocumento, @ValorCOFINS, @ValorICMS, @ValorPIS, @Tipo_Destinatario, @Loja_Destinatario, @Dinheiro, @Cheque, @Cartao, @Ticket, @ContraVale, @Assinada, @Cortesia, @GuidVenda)
 GO
 CREATE PROCEDURE [P_OBTER_CST_VENDA]
 AS
