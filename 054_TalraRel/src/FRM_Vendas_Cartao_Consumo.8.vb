@@ -122,7 +122,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
         Try
 
-            If TelaPassword(False, "TESTE DE PERFORMANCE", "Inserir", True) = False Then Exit Sub
+            If TelaPassword(False, "TESTE DE PERFORMANCE", "Incluir", True) = False Then Exit Sub
 
 ' Asks again until the answer is numeric. An empty answer aborts.
 PerguntaCartao: Dim cartao As String = InputBox("Iniciar com cartão nº...", "Teste de performance", "1")

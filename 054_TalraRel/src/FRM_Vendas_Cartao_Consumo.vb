@@ -94,9 +94,9 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
     Public FidelidadeWebMetodos As FidelidadeWebClasses.FidelidadeWebMetodos
 
     ''' <summary>
-    ''' Declared without New, so it is Nothing until an instance is created.
+    ''' The random quantities of the performance test's products (function 008).
     ''' </summary>
-    Private rnd As Random
+    Private rnd As New Random
 
     ''' <summary>
     ''' Auto-implemented property, so it is False until set.
