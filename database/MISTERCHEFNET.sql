@@ -15994,16 +15994,22 @@ AS
 SELECT ISNULL(SUM([Quantidade] * [Preço]), 0) AS [Subtotal] FROM [Movimentação] WHERE [MESA] = @MesaBalcao
 GO
 CREATE PROCEDURE [Vendas_Cartao_Verifica_Cartao_Gerado]
+@Cartao decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+-- the card, when it was generated, with its release for use
+SELECT [Liberado] FROM [Cartoes Gerados] WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Vendas_Cartoes_Seleciona_Bloqueados]
+@Cartao decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+-- the card, when it is blocked
+SELECT [Cartão] FROM [Cartões Bloqueados] WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Vendas_Cartoes_Seleciona_Cartao_Pago]
+@Cartao decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+-- the card, when an account of it was paid
+SELECT DISTINCT [Cartão] FROM [Cartões Pagos] WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Vendas_Deleta_Produto_Movimentacao]
 @arzMesa decimal(18,4) = NULL,
