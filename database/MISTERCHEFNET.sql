@@ -2589,7 +2589,7 @@ GO
 CREATE TABLE [Divide Cupom CPF CNPJ] (
 [Mesa] int NULL,
 [Inteiro] varchar(100) NULL,
-[CPFCNPJ] varchar(20) NULL
+[CPF ou CNPJ] varchar(20) NULL
 )
 GO
 CREATE TABLE [ECF Aliquotas] (
@@ -9836,14 +9836,14 @@ CREATE PROCEDURE [Divide_Cupom_CPF_CNPJ_Deleta]
 @Mesa int = NULL,
 @CPFCNPJ varchar(20) = NULL
 AS
-DELETE FROM [Divide Cupom CPF CNPJ] WHERE [Mesa] = @Mesa AND [CPFCNPJ] = @CPFCNPJ
+DELETE FROM [Divide Cupom CPF CNPJ] WHERE [Mesa] = @Mesa AND [CPF ou CNPJ] = @CPFCNPJ
 GO
 CREATE PROCEDURE [Divide_Cupom_CPF_CNPJ_Insert]
 @Mesa int = NULL,
 @CPFCNPJ varchar(20) = NULL
 AS
 -- the CPF/CNPJ one of the table's split receipts is issued to
-INSERT INTO [Divide Cupom CPF CNPJ] ([Mesa], [CPFCNPJ]) VALUES (@Mesa, @CPFCNPJ)
+INSERT INTO [Divide Cupom CPF CNPJ] ([Mesa], [CPF ou CNPJ]) VALUES (@Mesa, @CPFCNPJ)
 GO
 CREATE PROCEDURE [Divide_Cupom_Insert]
 @Mesa int = NULL,
