@@ -2590,7 +2590,7 @@ GO
 CREATE TABLE [Divide Cupom CPF CNPJ] (
 [Mesa] int NULL,
 [Inteiro] varchar(100) NULL,
-[CPFCNPJ] varchar(20) NULL
+[CPF ou CNPJ] varchar(20) NULL
 )
 GO
 CREATE TABLE [ECF Aliquotas] (
@@ -9948,14 +9948,14 @@ CREATE PROCEDURE [Divide_Cupom_CPF_CNPJ_Deleta]
 @Mesa int = NULL,
 @CPFCNPJ varchar(20) = NULL
 AS
-DELETE FROM [Divide Cupom CPF CNPJ] WHERE [Mesa] = @Mesa AND [CPFCNPJ] = @CPFCNPJ
+DELETE FROM [Divide Cupom CPF CNPJ] WHERE [Mesa] = @Mesa AND [CPF ou CNPJ] = @CPFCNPJ
 GO
 CREATE PROCEDURE [Divide_Cupom_CPF_CNPJ_Insert]
 @Mesa int = NULL,
 @CPFCNPJ varchar(20) = NULL
 AS
 -- the CPF/CNPJ one of the table's split receipts is issued to
-INSERT INTO [Divide Cupom CPF CNPJ] ([Mesa], [CPFCNPJ]) VALUES (@Mesa, @CPFCNPJ)
+INSERT INTO [Divide Cupom CPF CNPJ] ([Mesa], [CPF ou CNPJ]) VALUES (@Mesa, @CPFCNPJ)
 GO
 CREATE PROCEDURE [Divide_Cupom_Insert]
 @Mesa int = NULL,
@@ -16106,16 +16106,22 @@ AS
 SELECT ISNULL(SUM([Quantidade] * [Preço]), 0) AS [Subtotal] FROM [Movimentação] WHERE [MESA] = @MesaBalcao
 GO
 CREATE PROCEDURE [Vendas_Cartao_Verifica_Cartao_Gerado]
+@Cartao decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+-- the card, when it was generated, with its release for use
+SELECT [Liberado] FROM [Cartoes Gerados] WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Vendas_Cartoes_Seleciona_Bloqueados]
+@Cartao decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+-- the card, when it is blocked
+SELECT [Cartão] FROM [Cartões Bloqueados] WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Vendas_Cartoes_Seleciona_Cartao_Pago]
+@Cartao decimal(18,4) = NULL
 AS
-SELECT * FROM [Movimentação]
+-- the card, when an account of it was paid
+SELECT DISTINCT [Cartão] FROM [Cartões Pagos] WHERE [Cartão] = @Cartao
 GO
 CREATE PROCEDURE [Vendas_Deleta_Produto_Movimentacao]
 @arzMesa decimal(18,4) = NULL,
