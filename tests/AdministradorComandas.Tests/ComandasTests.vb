@@ -276,7 +276,7 @@ Public Class ComandasTests
             Using da As New SqlClient.SqlDataAdapter("SELECT [Código Produto], [Nome Produto], [Preço Venda] FROM [Estoque] ORDER BY [Código Produto]", Configuracoes.Config.ConexaoDadosLocal)
                 da.Fill(estoque)
             End Using
-            Assert.DoesNotContain(estoque.Rows.Cast(Of DataRow), Function(r) CStr(r(1)) = "PRODUTO ANTIGO")
+            Assert.DoesNotContain(estoque.Rows.Cast(Of DataRow), Function(r) Convert.ToString(r(1)) = "PRODUTO ANTIGO")
             Dim novo = estoque.Select("[Código Produto] = 9522")
             Assert.Equal(1, novo.Length)
             Assert.Equal(12.5D, CDec(novo(0)(2)))
