@@ -64,6 +64,9 @@ namespace ImportadorFechamentoCaixa.Tests
         {
             string pasta = Pasta(), raiz = Path.Combine(pasta, "ftp");
             Executar("DELETE FROM [Fechamentos Recebidos] WHERE [Loja] = 967; INSERT INTO [Fechamentos Recebidos] ([Loja], [Nº Caixa], [Nº Fechamento], [Nº Fechamento 2]) VALUES (967, 967, 4, 4)");
+            // the import refuses while a register is open on this server: registers other tests
+            // opened are closed
+            Executar("UPDATE [Abertura Caixa] SET [Data/Hora Fechamento] = GETDATE() WHERE [Data/Hora Fechamento] IS NULL");
             int porta = 21000 + new Random().Next(5000);
             var ftp = Ftp.Servidor.Iniciar(raiz, porta, "loja", "s3nha");
             string anterior = Environment.CurrentDirectory;

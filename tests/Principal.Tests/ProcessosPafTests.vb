@@ -13,11 +13,12 @@ Public Class ProcessosPafTests
     End Sub
 
     ' J-069-1: the stock table as a file: its E1 header with the store's CNPJ, an E2 line for the
-    ' store's product, the E9 count, signed (EAD) with the store's PAF-ECF key pair
+    ' store's product, the E9 count, signed (EAD) with the store's PAF-ECF key pair (a store of the
+    ' test's own, 969, so that products other tests leave in store 1 stay out)
     <Fact>
     Public Sub TabelaDeEstoqueEmArquivoAssinado()
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 96901; " &
-                          "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade], [Preço Venda], [Imposto], [Tributo]) VALUES (96901, 1, 'TESTE ESTOQUE PAF', 'UN', 7.5, 18, 'T')")
+                          "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade], [Preço Venda], [Imposto], [Tributo]) VALUES (96901, 969, 'TESTE ESTOQUE PAF', 'UN', 7.5, 18, 'T')")
         ' the store's PAF-ECF key pair, as the program's installation leaves it
         Dim chave = New Security.Cryptography.RSACryptoServiceProvider(1024).ExportParameters(True)
         File.WriteAllText("C:/Ms/MisterChefNet/ChavePublicaPAF.txt", BitConverter.ToString(chave.Modulus).Replace("-", ""))
@@ -25,7 +26,7 @@ Public Class ProcessosPafTests
         File.Delete("C:/Ms/SelleRioNet/TabEstq.txt")
         Try
             Dim ok As Boolean
-            Dim mensagens = Ambiente.FechandoMensagens(Sub() ok = New ProcPAF.claProcessosPAF().TabelaEstoqueECF("BEMATECH MP4200", "11222333000181", "110042490114", "1", "LOJA 1 LTDA", Config.ConexaoDados, True, "SP", False, "BE091010100011234567", Config.ConexaoDados, Now.ToString("dd/MM/yyyy"), "1", "1", ""))
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() ok = New ProcPAF.claProcessosPAF().TabelaEstoqueECF("BEMATECH MP4200", "11222333000181", "110042490114", "969", "LOJA 1 LTDA", Config.ConexaoDados, True, "SP", False, "BE091010100011234567", Config.ConexaoDados, Now.ToString("dd/MM/yyyy"), "1", "1", ""))
             Assert.True(ok, String.Join(" / ", mensagens))
             Assert.Contains(mensagens, Function(m) m.Contains("TabEstq.txt) foi gerado"))
             Dim linhas = File.ReadAllLines("C:/Ms/SelleRioNet/TabEstq.txt")

@@ -247,13 +247,19 @@ Public Class TerminaisTests
     End Sub
 
     ' J-028-9: "Cardápio" sends the products to the terminals as entries (product code + 32),
+    ' the store these tests give the terminals' menu
+    Private Const LojaPropria As Integer = 928
+
     ' after the code ranges are confirmed, and lists them in the window's grid
     <Fact>
     Public Sub CardapioEnviadoAosTerminais()
         Inicia()
         Const Prato As Integer = 795
+        ' a store of the test's own, so that products other tests leave in store 1 stay out
+        Dim loja = ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja
+        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = CStr(LojaPropria)
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Prato)
-        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Loja], [Não Exibir no Cardápio]) VALUES (" & Prato & ", 'PRATO RF', 1, 0)")
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Loja], [Não Exibir no Cardápio]) VALUES (" & Prato & ", 'PRATO RF', " & LojaPropria & ", 0)")
         Dim tela = NovaTela()
         Try
             Dim log = Botao(tela, "BtCardapio")
@@ -261,6 +267,7 @@ Public Class TerminaisTests
             Dim grade = CType(Membro(tela, "GridControl3").DataSource, DataTable)
             Assert.Contains(grade.Rows.Cast(Of DataRow), Function(r) CInt(r("Posicao")) = Prato + 32)
         Finally
+            ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = loja
             tela.Dispose()
             Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Prato)
         End Try
@@ -274,6 +281,12 @@ Public Class TerminaisTests
         Const Observacao As Integer = 899
         Dim prePago = Configuracoes.Config.Config_Cartao_Pre_Pago
         Configuracoes.Config.Config_Cartao_Pre_Pago = True
+        ' a store of the test's own with one product of a subgroup, so that products other tests
+        ' leave in store 1 stay out of the tree
+        Dim loja = ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja
+        ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = CStr(LojaPropria)
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 796")
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Loja], [Subgrupo], [Não Exibir no Cardápio]) VALUES (796, 'PRATO ARVORE', " & LojaPropria & ", 'PRATOS', 0)")
         Dim rf = Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/RF.ini")
         Ambiente.Consulta("DELETE FROM [Observações] WHERE [Código Observação] = " & Observacao)
         Ambiente.Consulta("INSERT INTO [Observações] ([Código Observação], [Observação]) VALUES (" & Observacao & ", 'SEM CEBOLA')")
@@ -286,6 +299,8 @@ Public Class TerminaisTests
             Dim arvore = log.Substring(log.IndexOf("arvore: abre #OBSERVACOES"))
             Assert.True(arvore.Contains("arvore: item " & Observacao & " SEM CEBOLA") AndAlso log.Contains("arvore: envia"), log)
         Finally
+            ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = loja
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 796")
             Configuracoes.Config.Config_Cartao_Pre_Pago = prePago
             File.Delete(rf)
             tela.Dispose()
