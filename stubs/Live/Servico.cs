@@ -95,6 +95,8 @@ namespace ServicoLive
                 }
                 w.WriteEndDocument();
             }
+            // each answer closes its connection: a second request kept alive on the same one was seen left unanswered
+            contexto.Response.KeepAlive = false;
             contexto.Response.ContentType = "text/xml; charset=utf-8";
             contexto.Response.OutputStream.Write(resposta.GetBuffer(), 0, (int)resposta.Length);
             contexto.Response.Close();
