@@ -75,4 +75,64 @@ Public Class ProcessosPafTests
         Assert.DoesNotContain(impresso().Substring(antes).Split(ChrW(10)), Function(l) l.StartsWith("Gerencial|"))
     End Sub
 
+    ' J-069-5: the product-reclassification NF-e, as the till's opening and Z reduction run it when
+    ' the closing settings ask for it (GeraNFeReclassProd): for the store's last movement day before
+    ' today (a store of the test's own, 695, whose composed product was sold on the ECF yesterday),
+    ' an entry note of its ingredient (CFOP 1926) and an exit note of the composed product (CFOP
+    ' 5926), from the store to itself, in the outgoing folder with its next two numbers, and the day
+    ' of the last note stored
+    <Fact>
+    Public Sub NotasDeReclassificacaoDosInsumos()
+        Dim ontem As String = Today.AddDays(-1).ToString("yyyy-MM-dd")
+        Dim limpa As String = "DELETE FROM [Lojas] WHERE [Código Loja] = 695; DELETE FROM [Estoque] WHERE [Código Produto] IN (69501, 69502); DELETE FROM [Composições] WHERE [Código Composto] = 69501; " &
+                              "DELETE FROM [ECF Log] WHERE [Nº Loja] = 695; DELETE FROM [ECF Item Log] WHERE [Nº Loja] = 695; "
+        Ambiente.Consulta(limpa &
+                          "INSERT INTO [Lojas] ([Código Loja], [NOME LOJA], [Razão Social], [Estado], [Cidade], [CNPJ], [SERIE], [Num_NFe_Atual], [Endereço], [Número], [Bairro], [CEP], [DDD], [Telefone], [Inscrição Estadual]) " &
+                          "VALUES (695, 'LOJA 695', 'LOJA 695', 'SP', 'SAO PAULO', '69.500.000/0001-95', '1', '10', 'RUA AUGUSTA', 695, 'CONSOLACAO', '01305-000', '11', '3333-4444', '111.222.333.444'); " &
+                          "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade], [Produto Composto], [Preço Compra], [Preço Venda], [Imposto], [Tributo], [COD_NCM]) VALUES " &
+                          "(69501, 695, 'TESTE COMPOSTO RECLASS', 'UN', 1, 0, 30, 18, 'T', '21069090'), (69502, 695, 'TESTE INSUMO RECLASS', 'KG', 0, 12, 0, 18, 'T', '04061010'); " &
+                          "INSERT INTO [Composições] ([LOJA], [Código Composto], [Código Composição], [Quantidade]) VALUES (695, 69501, 69502, 0.25); " &
+                          "INSERT INTO [ECF Log] ([Nº Loja], [DATA MOVIMENTO], [coo], [CCF], [Nº Serie ECF], [Cancelado]) VALUES (695, '" & ontem & "', 6951, 6951, 'TESTE695', 'N'); " &
+                          "INSERT INTO [ECF Item Log] ([Nº Loja], [Data Movimento], [COO], [CCF], [Nº Serie ECF], [Código Item], [Quantidade], [Cancelado]) VALUES (695, '" & ontem & "', 6951, 6951, 'TESTE695', 69501, 2, 'N'); " &
+                          "UPDATE [Configurações Fechamento Caixa] SET [GeraNFeReclassProd] = '1', [DataNFeInsumo] = NULL; UPDATE [NFe] SET [VersaoLayout] = '4.00'")
+        Directory.CreateDirectory("C:/Ms/SelleRioNet/NF-e/Enviar")
+        For Each anterior In Directory.GetFiles("C:/Ms/SelleRioNet/NF-e/Enviar", "35????69500000000195*.xml")
+            File.Delete(anterior)
+        Next
+        Dim loja As String = ClasseFuncoesGerais.ConfigLoja
+        Dim cnpj As String = Config.ConfigCNPJ
+        Try
+            Dim cls As New ClasseFuncoesGerais
+            Assert.True(cls.ConfiguracaoMrCHEF(True, False))
+            Assert.True(Config.Config_Caixa_Gera_NFe_Reclassificacao_Prod)
+            ClasseFuncoesGerais.ConfigLoja = "695"
+            Config.ConfigCNPJ = "69.500.000/0001-95" ' the store's, as a passed licence check leaves it
+            Dim ok As Boolean
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() ok = New ProcPAF.claProcessosPAF With {.ComCLS = cls}.GeraNfeReclassificacaoProd())
+            Assert.True(ok, String.Join(" / ", mensagens))
+            Dim ns As New Xml.XmlNamespaceManager(New Xml.NameTable)
+            ns.AddNamespace("n", "http://www.portalfiscal.inf.br/nfe")
+            Dim nota = Function(numero As Integer)
+                           Dim xml As New Xml.XmlDocument
+                           xml.Load(Directory.GetFiles("C:/Ms/SelleRioNet/NF-e/Enviar", "35????69500000000195550010000000" & numero & "*.xml").Single())
+                           Return xml
+                       End Function
+            Dim entrada = nota(11), saida = nota(12)
+            Assert.Equal("0", entrada.SelectSingleNode("//n:ide/n:tpNF", ns).InnerText)
+            Assert.Equal("69500000000195", entrada.SelectSingleNode("//n:dest/n:CNPJ", ns).InnerText)
+            Assert.Equal("69502", entrada.SelectSingleNode("//n:det/n:prod/n:cProd", ns).InnerText)
+            Assert.Equal("1926", entrada.SelectSingleNode("//n:det/n:prod/n:CFOP", ns).InnerText)
+            Assert.Equal(0.5D, CDec(Val(entrada.SelectSingleNode("//n:det/n:prod/n:qCom", ns).InnerText)))
+            Assert.Equal("1", saida.SelectSingleNode("//n:ide/n:tpNF", ns).InnerText)
+            Assert.Equal("69501", saida.SelectSingleNode("//n:det/n:prod/n:cProd", ns).InnerText)
+            Assert.Equal("5926", saida.SelectSingleNode("//n:det/n:prod/n:CFOP", ns).InnerText)
+            Assert.Equal(Today, CDate(Ambiente.Consulta("SELECT [DataNFeInsumo] FROM [Configurações Fechamento Caixa]").Rows(0)(0)).Date)
+        Finally
+            ClasseFuncoesGerais.ConfigLoja = loja
+            Config.ConfigCNPJ = cnpj
+            Config.Config_Caixa_Gera_NFe_Reclassificacao_Prod = False
+            Ambiente.Consulta(limpa & "UPDATE [Configurações Fechamento Caixa] SET [GeraNFeReclassProd] = NULL, [DataNFeInsumo] = NULL; UPDATE [NFe] SET [VersaoLayout] = NULL")
+        End Try
+    End Sub
+
 End Class
