@@ -13198,8 +13198,35 @@ VALUES (0, @Loja, @Nome_Cliente, @Logradouro, @Logradouro, @Bairro, @Cidade, @UF
 SELECT * FROM [Clientes] WHERE [Código Cliente] = 0 AND [Loja] = @Loja
 GO
 CREATE PROCEDURE [NFe_LISTAR_ITENS_PAGAMENTO]
+@GuidNfe uniqueidentifier = NULL
 AS
-SELECT * FROM [NFe]
+-- the items of the NF-e being paid (the NF-e screen saves them before its payment), in the columns
+-- Pagamento_Seleciona_Produtos gives for a table's items, with the store's product data
+SELECT I.[Produto_CodigoProduto] AS [Código Produto], I.[Produto_Descricao] AS [Nome Produto], I.[Operador], I.[Quantidade], ISNULL(I.[Produto_Unidade], E.[Unidade]) AS [Unidade],
+ISNULL(I.[Produto_Grupo], E.[Grupo]) AS [Grupo], ISNULL(I.[Produto_Subgrupo], E.[Subgrupo]) AS [SubGrupo], I.[Produto_PrecoUnitario] AS [Preço], I.[Produto_PrecoUnitario] AS [PRECO_ITEM], E.[Fornecedor], NULL AS [Composição], NULL AS [Observação],
+NULL AS [Garçom], 0 AS [Contador Inteiros], NULL AS [Local Impressão], E.[Cobrar Serviço], NULL AS [Hora], NULL AS [Terminal], NULL AS [Código Cliente],
+NULL AS [Promotor], E.[Créditos], E.[Imposto], ISNULL(I.[Produto_Tributacao], E.[Tributo]) AS [Tributo],
+0 AS [1/3], NULL AS [Código Adicional], 0 AS [Impresso], NULL AS [Loja Cliente], E.[Pontos], GETDATE() AS [Data/Hora], 0 AS [Baixa de Estoque],
+0 AS [BAIXOU_ESTOQUE], NULL AS [COO], NULL AS [Serie Fiscal], NULL AS [Nº do ECF], NULL AS [Nº NFD], 0 AS [Vários Cartões],
+0 AS [AcrescimoFracionado], I.[GuidVenda],
+E.[Preço Compra], E.[Dividido por], E.[Pesável], E.[Produto Composto], E.[Não exibir no cardápio] AS [Não Exibir no Cardápio],
+I.[Produto_CFOP] AS [CFOP_venda], I.[Produto_CFOP] AS [CFOP], ISNULL(I.[ICMSRegimeNormal_CST], E.[CST]) AS [CST], E.[CSOSN], ISNULL(I.[ICMSSimplesNacional_CSOSN], E.[CST_CSOSN_Venda]) AS [CST_CSOSN_Venda], ISNULL(I.[PIS_CST], E.[CST_PIS]) AS [CST_PIS], ISNULL(I.[COFINS_CST], E.[CST_COFINS]) AS [CST_COFINS],
+E.[PIS], E.[PIS_Tipo_Calculo], E.[PIS_valor], E.[COFINS], E.[COFINS_TIPO_CALCULO], E.[COFINS_VALOR],
+ISNULL(E.[PER_REDUCAO_BC_ICMS], 0) AS [PER_REDUCAO_BC_ICMS], ISNULL(I.[Produto_TipoItem], E.[TIPO_ITEM]) AS [TIPO_ITEM],
+CAST(0 AS bit) AS [Promocao], 0 AS [PromocaoHabilitada], E.[Promo Preço] AS [Preco_Promo], 0 AS [PromoPercentual], E.[Promo Data Inicio] AS [PromoDataInicio],
+E.[Promo Data Fim] AS [PromoDataFim], E.[Promo Hora Inicio] AS [PromoHoraInicio], E.[Promo Hora Fim] AS [PromoHoraFim],
+ISNULL(I.[Desconto], 0) AS [Desconto], ISNULL(I.[Acrescimo], 0) AS [Acrescimo], CAST(0 AS decimal(18,4)) AS [DescontoCalculoRateio],
+I.[Produto_PrecoUnitario] AS [ValorUnitario], I.[Quantidade] * I.[Produto_PrecoUnitario] AS [ValorLiquido],
+ISNULL(I.[ICMSRegimeNormal_BaseCalculoFinal], 0) AS [BaseCalculoICMS], ISNULL(I.[ICMSRegimeNormal_ValorTotal], 0) AS [ValorICMS], ISNULL(I.[PIS_BaseCalculo], 0) AS [BaseCalculoPIS],
+ISNULL(I.[PIS_ValorTotal], 0) AS [ValorPIS], ISNULL(I.[COFINS_BaseCalculo], 0) AS [BaseCalculoCOFINS], ISNULL(I.[COFINS_ValorTotal], 0) AS [ValorCOFINS],
+NULL AS [Mesa Original], NULL AS [Data Movimento ECF], I.[GuidNfe], NULL AS [OfertaFidelidadeWeb], NULL AS [CodigoAgenteTuristico], E.[ProdutoHappyHour],
+I.[Produto_PrecoUnitario] AS [Preço Original], ISNULL(I.[Produto_NCM], CAST(E.[COD_NCM] AS varchar(8))) AS [COD_NCM], ISNULL(E.[CSOSN], 0) AS [EhCSOSN], E.[CodServicoAbrasf], E.[IndicadorNaturezaOperacaoISSQN], E.[IndicadorIncentivoFiscal],
+ISNULL(E.[ValorTributosFederais], 0) AS [ValorTributosFederais], ISNULL(E.[ValorTributosEstaduais], 0) AS [ValorTributosEstaduais],
+ISNULL(E.[ValorTributosMunicipais], 0) AS [ValorTributosMunicipais], E.[Fonte], E.[Chave], 0 AS [descontoSocioTorcedor],
+ISNULL(I.[Desconto], 0) AS [valorDesconto], CAST(0 AS decimal(18,4)) AS [AcrescimoRateado], CAST(0 AS decimal(18,4)) AS [DescontoRateado],
+ROW_NUMBER() OVER (ORDER BY I.[Produto_CodigoProduto]) AS [numeroItem]
+FROM [NFe Itens] I LEFT JOIN [Estoque] E ON E.[Código Produto] = I.[Produto_CodigoProduto] AND E.[Loja] = I.[CodigoLoja]
+WHERE I.[GuidNfe] = @GuidNfe
 GO
 CREATE PROCEDURE [NFE_ObterCuponsParaReferenciar]
 @DataInicial datetime = NULL,

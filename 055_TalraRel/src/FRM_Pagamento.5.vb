@@ -494,6 +494,9 @@ Finallysucess:
                         FinallyPagamento = False
                         Exit Function
                     End If
+                ElseIf ComCLS.FrmVenda = "NFe" Then
+                    ' NF-e: the NF-e screen issues the note once paid; the payment is only recorded.
+                    GoTo Finallycompachados
                 ElseIf Config.MODO_SISTEMA = ModoSistema.NFCe Or Config.MODO_SISTEMA = ModoSistema.Hibrido And Config.Licenca_NFCe Then
                     ' NFC-e: the note goes out through FiscalManager (m_NFCe), as the delivery
                     ' screen's EmitirNFCe sends it; its number is the sale's COO. A card through TEF
@@ -1265,7 +1268,7 @@ DefinePagamento:
 
                     ' From here each recording step sets its FrmOk flag. A failure sets
                     ' FalhouGravacao for the Finally block.
-                    If ComCLS.ProdutoInsertVendido(ComCLS.ConexaoDadosLocal, arzNumero, ComCLS.CupomPgto, ComCLS.FrmVenda, ComCLS.ConfigUsuarioNome, ComCLS.ConfigLoja, ComCLS.ConfigDataCaixa, ComCLS.CaixaNumero, txtCortesia.Text, txtDinheiro.Text, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, arzCOOUsado, ValorComplementoConsumo, ComCLS.ConfigPeriodo, ClienteEcfNfe.CPF, ECFSerial, ECFNum, NumeroNFD, clFldCodigo, Dividido, Count, ComCLS.NumeroBNF, ComCLS.SerieBNF, ComCLS.SubserieBNF, ComCLS.Config_Data_Movimento_ECF, False, GuidNFCe, valorDesconto:=C_decCampo(txtDesconto.Text), valorSubTotal:=C_decCampo(txtSubtotal.Text), valorAcrescimoServico:=C_decCampo(txtServico.Text), VendaNFCe:=GuidNFCe IsNot Nothing) = True Then
+                    If ComCLS.ProdutoInsertVendido(ComCLS.ConexaoDadosLocal, arzNumero, ComCLS.CupomPgto, ComCLS.FrmVenda, ComCLS.ConfigUsuarioNome, ComCLS.ConfigLoja, ComCLS.ConfigDataCaixa, ComCLS.CaixaNumero, txtCortesia.Text, txtDinheiro.Text, txtCheque.Text, txtCartao.Text, txtTicket.Text, txtContraVale.Text, txtAssinada.Text, arzCOOUsado, ValorComplementoConsumo, ComCLS.ConfigPeriodo, ClienteEcfNfe.CPF, ECFSerial, ECFNum, NumeroNFD, clFldCodigo, Dividido, Count, ComCLS.NumeroBNF, ComCLS.SerieBNF, ComCLS.SubserieBNF, ComCLS.Config_Data_Movimento_ECF, False, If(ComCLS.FrmVenda = "NFe", GuidVenda(TipoNfeEntrega), GuidNFCe), CodigoClienteDestinatario, CodigoFornecedorDestinatario, CodigoLojaCliente, valorDesconto:=C_decCampo(txtDesconto.Text), valorSubTotal:=C_decCampo(txtSubtotal.Text), valorAcrescimoServico:=C_decCampo(txtServico.Text), VendaNFCe:=GuidNFCe IsNot Nothing) = True Then
                         FrmOkProduto = True
                     Else
                         FalhouGravacao = True
@@ -1442,6 +1445,7 @@ FimFreePass:
                 End If
 
                 PedidoRecebidoOk = True
+                If ComCLS.FrmVenda = "NFe" Then nfeFinalizouPagamento = True
                 ' Apart from the delivery cleanup at 1032, this is the only place that returns
                 ' True.
                 FinallyPagamento = True
