@@ -145,12 +145,14 @@ Public Class FidelidadeTests
     End Function
 
     ' the screens the program opened modal and left undisposed, disposed here on this thread and
-    ' not by Mono's finalizer thread
+    ' not by Mono's finalizer thread; but not the consumer's identification (FuncoesDados.FRM_CPF_CNPJ),
+    ' the one copy the program keeps and shows again at each sale: disposed, the next sale's
+    ' ShowDialog of it fails and leaves that sale's screen unable to close
     Private Shared ReadOnly vistas As New List(Of Form)
 
     Private Shared Sub Descarta()
         For Each f In vistas
-            If Not f.IsDisposed Then f.Dispose()
+            If Not f.IsDisposed AndAlso f IsNot FuncoesDados.FRM_CPF_CNPJ Then f.Dispose()
         Next
         vistas.Clear()
     End Sub
@@ -374,7 +376,7 @@ Public Class FidelidadeTests
     ' J-054-66: a sale's points sent to Fidelidade Web (15 for 30,00), then Imprimir Saldo
     ' Fidelidade at the table screen: the consumer identified by CPF and the balance the service
     ' keeps for him shown
-    <Fact(Skip:="passes, but what it leaves in the process makes a later delivery dispatch (Entrega2Tests.SaidaDoEntregador) wait without end; not yet found")>
+    <Fact>
     Public Sub FidelidadeWebPontosEnviadosESaldoMostrado()
         Dim servico = Global.FidelidadeWeb.Servico.Iniciar("http://127.0.0.1:" & Porta & "/", Token, pasta)
         Try
