@@ -252,6 +252,10 @@ Partial Public Class FRM_Pagamento
                 Me.ListViewCartaoTicket.Items.Clear()
                 Dim cartao As New ClassesMisterChefNet.CartaoCredito
                 cartao.CartaoNome = "AMEX"
+                ' the register records a card payment by the card's code (CaixaInsertPagamento): the store's AMEX
+                For Each linha As DataRow In ComCLS.RetornaDataSet(Config.ConexaoDados, "Execute Pagamento_Seleciona_Cartoes_Credito " & crtNumero(ClasseFuncoesGerais.ConfigLoja) & ",''", False, True).Tables(0).Select("[Nome Cartão] = 'AMEX'")
+                    cartao.CartaoCod = CStr(linha("Código Cartão"))
+                Next
                 cartao.CartaoValor = ComCLS.FormataPreco(Me.txtTotal.Text.ToString)
                 cartao.TefPorDll = False
                 cartao.Credito = "DÉBITO"
