@@ -253,7 +253,13 @@ Partial Public Class FRM_Pagamento
                 Dim cartao As New ClassesMisterChefNet.CartaoCredito
                 cartao.CartaoNome = "AMEX"
                 ' the register records a card payment by the card's code (CaixaInsertPagamento): the store's AMEX
-                For Each linha As DataRow In ComCLS.RetornaDataSet(Config.ConexaoDados, "Execute Pagamento_Seleciona_Cartoes_Credito " & crtNumero(ClasseFuncoesGerais.ConfigLoja) & ",''", False, True).Tables(0).Select("[Nome Cartão] = 'AMEX'")
+                Dim cartoes As New DataTable
+                Using da As New SqlDataAdapter("Pagamento_Seleciona_Cartoes_Credito", Config.ConexaoDados)
+                    da.SelectCommand.CommandType = CommandType.StoredProcedure
+                    da.SelectCommand.Parameters.AddWithValue("@Loja", CInt(ClasseFuncoesGerais.ConfigLoja))
+                    da.Fill(cartoes)
+                End Using
+                For Each linha As DataRow In cartoes.Select("[Nome Cartão] = 'AMEX'")
                     cartao.CartaoCod = CStr(linha("Código Cartão"))
                 Next
                 cartao.CartaoValor = ComCLS.FormataPreco(Me.txtTotal.Text.ToString)
