@@ -78,6 +78,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
     ''' <summary>
     ''' FRM1 is the payment screen the receipt fills; FRM2 is Nothing until an instance is assigned, so
     ''' check it before use.
+    ''' </summary>
     Dim FRM1 As New FRM_Pagamento
     Dim FRM2 As FRM_Vendas_Mapa_Mesas
 

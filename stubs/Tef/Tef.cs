@@ -177,11 +177,9 @@ namespace Tef
             r.Add("010-000 = " + Rede);
             r.Add("011-000 = " + (debito ? 32 : 56));
             r.Add("012-000 = " + t.Nsu);
-            r.Add("013-000 = " + t.Autorizacao);
             r.Add("022-000 = " + t.Data);
             r.Add("023-000 = " + t.Hora);
             r.Add("027-000 = " + t.Nsu);
-            r.Add("040-000 = " + (debito ? "DEBITO" : "CREDITO"));
             Comprovante(r, comprovante);
             r.Add("030-000 = TRANSACAO APROVADA NSU " + t.Nsu);
             r.Add("999-999 = 0");
@@ -214,7 +212,6 @@ namespace Tef
             r.Add("012-000 = " + t.Nsu);
             r.Add("022-000 = " + t.Data);
             r.Add("023-000 = " + t.Hora);
-            r.Add("025-000 = " + original.Nsu);
             Comprovante(r, new List<string>
             {
                 Rede,
