@@ -12,33 +12,15 @@ namespace ImportadorFechamentoCaixa.Tests
     // office's FTP stand-in, deleted there, unpacked and listed by store, register and number.
     public class ImportacaoFechamentoTests
     {
-        [System.Runtime.InteropServices.DllImport("libc")]
-        static extern int symlink(string alvo, string link);
-
         // J-047-1: a closing zip on the FTP is downloaded, removed there, unpacked and listed
         [Fact]
         public void FechamentoDoFtpEBaixadoDescompactadoEListado()
         {
-            string pasta = Path.Combine(Path.GetTempPath(), "importacao" + Guid.NewGuid().ToString("N"));
+            // the working folder as the importer's PC has it (SolicitacaoTests.Pasta)
+            string pasta = SolicitacaoTests.Pasta();
             string raiz = Path.Combine(pasta, "ftp");
             string recebidos = Path.Combine(pasta, "C:/Ms/SelleRioNet/Dados/Fechamentos/Recebidos");
             Directory.CreateDirectory(Path.Combine(raiz, "database", "96700001"));
-            Directory.CreateDirectory(recebidos);
-            // the INI files the library reads its settings from, pointing at the SQL Server stand-in
-            Directory.CreateDirectory(Path.Combine(pasta, "C:/Ms/MisterChefNet"));
-            Directory.CreateDirectory(Path.Combine(pasta, "C:/Ms/dravedex"));
-            string rede = "Servidor=localhost\nBanco=MISTERCHEFNET\nUsuario=sa\n";
-            string ini = "[Rede]\n" + rede + "[Rede Local]\n" + rede + "[Rede MDB]\nServidor=localhost\n[Dados do Cliente]\nLoja=1\n";
-            foreach (string arquivoIni in new[] { "misterchefnet.ini", "Misterchefnet.ini", "MisterChefNet.ini", "MISTERCHEFNET.INI" })
-                File.WriteAllText(Path.Combine(pasta, "C:/Ms/MisterChefNet", arquivoIni), ini);
-            File.WriteAllText(Path.Combine(pasta, "C:/Ms/dravedex/dravedex.ini"), "[Rede]\nSenha=\n[Rede Local]\nSenha=\n");
-            // each spelling of the folders the code names
-            symlink("C:", Path.Combine(pasta, "c:"));
-            symlink("Ms", Path.Combine(pasta, "C:/ms"));
-            symlink("MisterChefNet", Path.Combine(pasta, "C:/Ms/misterchefnet"));
-            symlink("MisterChefNet", Path.Combine(pasta, "C:/Ms/Misterchefnet"));
-            symlink("SelleRioNet", Path.Combine(pasta, "C:/Ms/sellerionet"));
-            symlink("dravedex", Path.Combine(pasta, "C:/Ms/DraveDex"));
             // a made-up closing, zipped with the stores' password as the closing sender leaves it
             string nome = "LJ0001CX001DT01022026No0007Per01";
             using (ZipOutputStream zip = new ZipOutputStream(File.Create(Path.Combine(raiz, "database", "96700001", nome + ".zip"))))

@@ -33,7 +33,7 @@ namespace ImportadorFechamentoCaixa.Tests
         // the working folder as the importer's PC has it: the INI files pointing at the SQL Server
         // stand-in, each spelling of the folders the code names, the closings' folders, and the
         // importer's settings as its window leaves them between runs (not stopped)
-        static string Pasta()
+        internal static string Pasta()
         {
             string pasta = Path.Combine(Path.GetTempPath(), "solicitacao" + Guid.NewGuid().ToString("N"));
             string raiz = Path.Combine(pasta, "ftp");

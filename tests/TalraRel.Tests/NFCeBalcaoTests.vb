@@ -69,11 +69,12 @@ Public Class NFCeBalcaoTests
 
     ''' <summary>
     ''' Sells both products at the counter (code, Enter for quantity 1), opens the payment with the
-    ''' empty Enter and pays 20,00 in cash with Enter on the last field; the consumer screen, where
-    ''' the payment asks for it, takes the default consumer (F5). A payment still open after
-    ''' <paramref name="espera"/> ticks of its screen is closed. Returns the boxes shown.
+    ''' empty Enter and pays 20,00 in cash with Enter on the last field, or as <paramref name="paga"/>
+    ''' does on the payment screen; the consumer screen, where the payment asks for it, takes the
+    ''' default consumer (F5). A payment still open after <paramref name="espera"/> ticks of its
+    ''' screen is closed. Returns the boxes shown.
     ''' </summary>
-    Private Shared Function VendeEPaga(ByVal espera As Integer) As List(Of String)
+    Friend Shared Function VendeEPaga(ByVal espera As Integer, Optional ByVal paga As Action(Of Form) = Nothing) As List(Of String)
         ComCLS.FrmVenda = "Balcão"
         Dim pago As Integer
         Dim relogio As New Timer With {.Interval = 50}
@@ -81,7 +82,9 @@ Public Class NFCeBalcaoTests
                                      For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
                                          If TypeOf f Is FRM_Pagamento AndAlso CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(f)) Then
                                              pago += 1
-                                             If pago = 1 Then
+                                             If pago = 1 AndAlso paga IsNot Nothing Then
+                                                 paga(f)
+                                             ElseIf pago = 1 Then
                                                  CType(Membro(f, "txtDinheiro"), Control).Text = "20,00"
                                                  Application.DoEvents()
                                                  ' out of this tick: Mono fires no timer again while its Tick waits in a screen

@@ -40,53 +40,16 @@ Public Class TefTests
     ''' consumer screen takes the default consumer. Returns the boxes shown.
     ''' </summary>
     Private Shared Function VendeNoCartao() As List(Of String)
-        ComCLS.FrmVenda = "Balcão"
-        Dim pago As Integer
-        Dim relogio As New Timer With {.Interval = 50}
-        AddHandler relogio.Tick, Sub()
-                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
-                                         If TypeOf f Is FRM_Pagamento AndAlso CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(f)) Then
-                                             pago += 1
-                                             If pago = 1 Then
-                                                 CType(Membro(f, "txtCartao"), Control).Text = "11,50"
-                                                 FuncoesDados.CartoesCredito = New List(Of CartaoCredito) From {New CartaoCredito With {.CartaoCod = CStr(Cartao), .CartaoNome = "CREDITO TEF", .CartaoValor = "11,50", .Credito = "CRÉDITO"}}
-                                                 ' as Enter on the card field leaves the chosen card (Enter_Cartao)
-                                                 CType(f, FRM_Pagamento).EscolheuCartao = True
-                                                 CType(f, FRM_Pagamento).QuantosF2 = 1
-                                                 Application.DoEvents()
-                                                 f.BeginInvoke(New Action(Sub() f.GetType().GetMethod("Click_TEF_Padrao", Flags).Invoke(f, Nothing)))
-                                             ElseIf pago > 400 Then
-                                                 f.GetType().GetField("AllowClose", Flags).SetValue(f, True)
-                                                 f.Close()
-                                             End If
-                                         ElseIf TypeOf f Is FRM_Cadastro_Cliente_ECFNFD Then
-                                             CType(Membro(f, "btnMenu_Consumidor_Padrao"), DevExpress.XtraBars.BarItem).PerformClick()
-                                         End If
-                                     Next
-                                 End Sub
-        Using New FiscalManager.FiscalManager("C:/NFCE/NEW", "http://localhost:9010/", New Sefaz.NotasSefaz("Sefaz"))
-            Return Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
-                Sub(t)
-                    Dim digita = Sub(texto As String)
-                                     If texto IsNot Nothing Then CType(Membro(t, "txtInputDado"), Control).Text = texto
-                                     If texto <> "" AndAlso CType(Membro(t, "lblOperacoes"), Control).Text = "Código" Then t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
-                                     t.AnalisaEnter(False)
-                                     Application.DoEvents()
-                                 End Sub
-                    Config.CaixaNumero = Caixa
-                    Try
-                        For Each p In {992831, 992832}
-                            digita(CStr(p))
-                            digita(Nothing)
-                        Next
-                        relogio.Start()
-                        digita("")
-                    Finally
-                        relogio.Dispose()
-                        t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
-                    End Try
-                End Sub)
-        End Using
+        Return NFCeBalcaoTests.VendeEPaga(400,
+            Sub(f)
+                CType(Membro(f, "txtCartao"), Control).Text = "11,50"
+                FuncoesDados.CartoesCredito = New List(Of CartaoCredito) From {New CartaoCredito With {.CartaoCod = CStr(Cartao), .CartaoNome = "CREDITO TEF", .CartaoValor = "11,50", .Credito = "CRÉDITO"}}
+                ' as Enter on the card field leaves the chosen card (Enter_Cartao)
+                CType(f, FRM_Pagamento).EscolheuCartao = True
+                CType(f, FRM_Pagamento).QuantosF2 = 1
+                Application.DoEvents()
+                f.BeginInvoke(New Action(Sub() f.GetType().GetMethod("Click_TEF_Padrao", Flags).Invoke(f, Nothing)))
+            End Sub)
     End Function
 
     ' J-054-51 (its card part) with J-012-21: the counter sale of 11,50 paid by credit card through
