@@ -55,15 +55,16 @@ Public Module ClasseGECF
     End Function
 
     ''' <summary>
-    ''' Queues the command for the manager and waits until it has been carried out; ExibeRetorno
-    ''' then holds its COO. On time-out the command stays queued and ExibeErro says so.
+    ''' Queues the command for the manager, when it can take commands, and waits until it has been
+    ''' carried out; ExibeRetorno then holds its COO. On time-out the command stays queued and
+    ''' ExibeErro says so.
     ''' </summary>
     Private Function Comando(ByVal Codigo As String, Optional ByVal Texto As String = "", Optional ByVal Nome As String = "",
                              Optional ByVal Valor As String = "0", Optional ByVal Inicio As String = "", Optional ByVal Fim As String = "",
                              Optional ByVal Serial As Boolean = False, Optional ByVal Rodape As String = "", Optional ByVal Cupom As String = "",
-                             Optional ByVal Vinculado As Boolean = False, Optional ByVal ArquivoTEF As String = "", Optional ByVal Remoto As Boolean = False) As Boolean
-        ExibeRetorno = ""
-        ExibeErro = ""
+                             Optional ByVal Vinculado As Boolean = False, Optional ByVal ArquivoTEF As String = "", Optional ByVal Remoto As Boolean = False,
+                             Optional ByVal Alerta As Boolean = False) As Boolean
+        If Not ValidaGECF(Alerta) Then Return False
         Dim nsu As Integer
         Try
             Dim enviado As Date
@@ -120,13 +121,11 @@ Public Module ClasseGECF
     End Function
 
     Public Function GECFAbreGaveta(ByVal Alerta As Boolean) As Boolean
-        If Not ValidaGECF(Alerta) Then Return False
-        Return Comando("0003")
+        Return Comando("0003", Alerta:=Alerta)
     End Function
 
     Public Function GECFArquivoCotepe(ByVal Data1 As String, ByVal Data2 As String, ByVal Alerta As Boolean) As Boolean
-        If Not ValidaGECF(Alerta) Then Return False
-        Return Comando("0022", Inicio:=DataGECF(Data1), Fim:=DataGECF(Data2))
+        Return Comando("0022", Inicio:=DataGECF(Data1), Fim:=DataGECF(Data2), Alerta:=Alerta)
     End Function
 
     Public Function GECFCancelaCupom(ByVal COO As String, ByVal Vinculado As Boolean) As Boolean
