@@ -78,6 +78,41 @@ namespace DAL
         }
 
         /// <summary>
+        /// The oldest pending command other than a sale for this workstation, with what the G-ECF
+        /// manager needs to carry it out (its data in [G-ECF Pagamentos] is read by GetVenda); null
+        /// when none is queued.
+        /// </summary>
+        public GECFComandos GetComandoEcf()
+        {
+            List<SqlParameter> listaParametros = new List<SqlParameter>();
+            listaParametros.Add(new SqlParameter("@ServidorGECF", Config.ConsultaNomePC()));
+            listaParametros.Add(new SqlParameter("@Venda", "0001"));
+
+            using (SqlDataReader sqlReader = Conn.GetDataReader("SELECT TOP 1 * FROM [G-ECF Comandos] WHERE [Servidor G-ECF] = @ServidorGECF AND [Finalizado] = 0 AND [Funcao] <> @Venda ORDER BY [Nsu]", listaParametros))
+            {
+                if (!sqlReader.Read()) return null;
+                return new GECFComandos()
+                {
+                    Nsu = ExtensionsMethods.ToInt32(sqlReader["Nsu"]),
+                    Funcao = ExtensionsMethods.ToStringDBNull(sqlReader["Funcao"]),
+                    NumCupom = ExtensionsMethods.ToStringDBNull(sqlReader["Nº Cupom"]),
+                    Vinculado = ExtensionsMethods.ToBoolean(sqlReader["Vinculado"]),
+                    NomeGerencial = ExtensionsMethods.ToStringDBNull(sqlReader["Nome Gerencial"])
+                };
+            }
+        }
+
+        /// <summary>
+        /// Keeps the CNPJ the manager's ECF answers with in its settings, where the tills read it.
+        /// </summary>
+        public void GravarCnpjEcf(string cnpj)
+        {
+            List<SqlParameter> listaParametros = new List<SqlParameter>();
+            listaParametros.Add(new SqlParameter("@Cnpj", cnpj));
+            Conn.ExecutarComando("UPDATE [G-ECF Configurações] SET [CNPJ_ECF] = @Cnpj", listaParametros);
+        }
+
+        /// <summary>
         /// Loads the payment header for one Nsu and eagerly fills in its items and card splits. The
         /// item and card queries run once per header row while this reader is still open. They open
         /// their own ConnectionManager rather than using Conn.

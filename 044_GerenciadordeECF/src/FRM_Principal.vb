@@ -2,7 +2,8 @@
 ''' The G-ECF manager's main window, which the checkout does not hold; written from what its
 ''' module and forms leave to it: the licence record decoded by Modulo.licenca, the ECF settings
 ''' read by retornoConfig, the start-up checks of FRM_Checagem_ECF (chacagem), then the queue of
-''' [G-ECF Comandos] for this PC, whose sales GECF_BLL prints one at a time on the ECF. Its menu
+''' [G-ECF Comandos] for this PC, whose sales GECF_BLL prints one at a time on the ECF and whose
+''' other commands it carries out on that ECF as a till would (executaComando). Its menu
 ''' opens the settings behind the password (senha), opens the drawer (gaveta) and ends (finaliza).
 ''' </summary>
 Public Class FRM_Principal
@@ -65,8 +66,10 @@ Public Class FRM_Principal
     End Sub
 
     ''' <summary>
-    ''' Prints the queued sales until GECF_BLL reports an empty queue ("Não possui mais impressão.");
-    ''' any other failure is shown and logged, and the command stays queued for the next tick.
+    ''' Prints the queued sales until GECF_BLL reports an empty queue ("Não possui mais impressão."),
+    ''' then carries out the other commands queued for this PC, oldest first (executaComando), each
+    ''' ended as a sale is, with the COO the ECF is at; any other failure is shown and logged, and
+    ''' the command stays queued for the next tick.
     ''' </summary>
     Public Sub ProcessaComandos()
         Try
@@ -78,7 +81,25 @@ Public Class FRM_Principal
             If ex.Message <> "Não possui mais impressão." Then
                 lblStatus.Text = ex.Message
                 ComCLS.cErro.GravaLogErro(ex, Me, "", False)
+                Exit Sub
             End If
+        End Try
+        Try
+            Dim dal As New DAL.GECF_DAL(ComCLS)
+            Dim comando As Model.GECFComandos = dal.GetComandoEcf()
+            Do While comando IsNot Nothing
+                ComECF.RetornoErro = ""
+                If Not executaComando(comando, dal.GetVenda(comando.Nsu, CInt(Config.NumeroLojaIni)).Single()) Then
+                    Throw New Exception("Comando " & comando.Funcao & " não executado pelo ECF. " & ComECF.RetornoErro)
+                End If
+                ComECF.ChecaCOOECF(configModelo, True, False, False)
+                dal.ExcluirFilaGecf(comando.Nsu, configSerie, comando.Funcao, ComECF.RetornoTexto, Config.Config_Perifericos_Numero_ECF)
+                lblStatus.Text = "Último comando: " & Now.ToString()
+                comando = dal.GetComandoEcf()
+            Loop
+        Catch ex As Exception
+            lblStatus.Text = ex.Message
+            ComCLS.cErro.GravaLogErro(ex, Me, "", False)
         End Try
     End Sub
 

@@ -229,6 +229,77 @@ Module Modulo
         End Try
     End Function
 
+    ''' <summary>
+    ''' Carries out on this PC's ECF (configModelo) a command other than a sale that a till queued
+    ''' for it, through the function the till calls on an ECF of its own, with what the till queued:
+    ''' the command's row (comando) and its [G-ECF Pagamentos] row (dados). The dates of the
+    ''' readings come as ddMMyyyy digits, a TEF slip as the text of its file. False when the ECF
+    ''' refuses it (ComECF.RetornoErro) or the code is none of the tills'.
+    ''' </summary>
+    Public Function executaComando(ByVal comando As Model.GECFComandos, ByVal dados As Model.Venda) As Boolean
+        Dim dia As String = Config.Config_Data_Movimento_ECF
+        Dim loja As String = ClasseFuncoesGerais.ConfigLoja
+        Dim numero As String = Config.Config_Perifericos_Numero_ECF
+        Dim valor As String = Format(dados.Dinheiro, "0.00")
+        Dim inicio As String = CStr(dados.NumeroInicio), fim As String = CStr(dados.NumeroFinal)
+        Dim data = Function(n As Integer) Format(n, "00000000").Insert(4, "/").Insert(2, "/")
+        Select Case comando.Funcao
+            Case "0002"
+                Return ComECF.ImprimeRelatorioGerencialECF(configModelo, dados.TextoGerencial, comando.NomeGerencial, Config.ConfigEstado, ComCLS.comTempECF, configSerie, Config.ConexaoDadosLocal, dia, Config.CaixaNumero, loja, numero)
+            Case "0003"
+                Return gaveta(configGaveta)
+            Case "0004"
+                Return ComECF.SangriaImprimeECF(configModelo, valor, configSerie, ComCLS.comTempECF, Config.ConexaoDadosLocal, dia, Config.CaixaNumero, loja, numero, Config.ConfigEstado, "")
+            Case "0005"
+                Return ComECF.SuprimentoImprimeECF(configModelo, valor, dados.TextoPromocional, configSerie, ComCLS.comTempECF, Config.ConexaoDadosLocal, dia, Config.CaixaNumero, loja, numero, Config.ConfigEstado)
+            Case "0006", "0007"
+                Dim arquivo As String = "C:\Ms\MisterChefNet\GECF" & comando.Nsu & ".tef"
+                IO.File.WriteAllText(arquivo, dados.TextoGerencial, System.Text.Encoding.Default)
+                Try
+                    If comando.Funcao = "0007" Then
+                        Return ComECF.ImprimeTEFADMECF(configModelo, arquivo, ComTEF.Config_Vias_TEF, comando.NomeGerencial, CStr(ComCLS.comTempECF), Config.ConexaoDadosLocal, configSerie, dia, loja, numero, False)
+                    End If
+                    Return ComECF.ImprimeTEFECF(configModelo, arquivo, ComTEF.Config_Vias_TEF, Format(dados.Cartao, "0.00"), "Cartao", comando.NomeGerencial, ComCLS.comTempECF, Config.ConexaoDadosLocal, configSerie, dia, loja, numero, False, comando.NumCupom, Format(dados.Cartao, "0.00"))
+                Finally
+                    IO.File.Delete(arquivo)
+                End Try
+            Case "0008"
+                Return ComECF.LeituraXECF(configModelo, "0", configSerie, ComCLS.comTempECF, Config.ConfigEstado)
+            Case "0009"
+                Return ComECF.LeituraMemoriaDataECF(configModelo, data(dados.NumeroInicio), data(dados.NumeroFinal), dados.IsPorSerial, False, configSerie, ComCLS.comTempECF, Config.ConfigEstado)
+            Case "0010"
+                Return ComECF.LeituraMemoriaReducoesECF(configModelo, inicio, fim, dados.IsPorSerial, False, configSerie, ComCLS.comTempECF, Config.ConfigEstado)
+            Case "0011"
+                Return ComECF.PeriodoInicializaECF(configModelo, valor, ComCLS.comTempECF)
+            Case "0012"
+                Return ComECF.TransfereMesaTotalECFRestaurante(configModelo, inicio, fim)
+            Case "0013"
+                Return ComECF.TransfereMesaItemECFRestaurante(configModelo, inicio, fim, loja, dados.TextoGerencial, False, "")
+            Case "0014"
+                Return ComECF.MapaResumoECF(configModelo, configSerie, ComCLS.comTempECF, Config.ConfigEstado)
+            Case "0015"
+                Return ComECF.Relatorio60AECF(configModelo, configSerie, ComCLS.comTempECF, Config.ConfigEstado)
+            Case "0017"
+                Return ComECF.Relatorio60MECF(configModelo, configSerie, ComCLS.comTempECF, Config.ConfigEstado)
+            Case "0018"
+                Dim cnpj As String = Trim(ComECF.CNPJMFD(configModelo))
+                If cnpj = "" Then Return False
+                Call New DAL.GECF_DAL(ComCLS).GravarCnpjEcf(cnpj)
+                Return True
+            Case "0019"
+                Return ComECF.CardapioECFRestaurante(configModelo)
+            Case "0020"
+                Return ComECF.CancelaUltimoCupomECF(configModelo, comando.NumCupom, comando.Vinculado, CStr(ComCLS.comTempECF), Config.ConexaoDadosLocal, configSerie, numero, Config.ConfigEstado, Config.CaixaNumero, loja, dia, False, Nothing)
+            Case "0021"
+                Return ComECF.RelatorioMovimentoAbertoECF(configModelo)
+            Case "0022"
+                Return ComECF.CotepeArquivoECF(configModelo, data(dados.NumeroInicio), data(dados.NumeroFinal))
+            Case "0023"
+                Return ComECF.DownloadMemoriaECF("1", configModelo, data(dados.NumeroInicio), data(dados.NumeroFinal), configSerie, ComCLS.comTempECF, Config.ConfigEstado, "", False)
+        End Select
+        Return False
+    End Function
+
     Public Function retornoConfig() As Boolean
         retornoConfig = False
         Try

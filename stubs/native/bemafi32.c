@@ -13,10 +13,11 @@
 
 static char serie[32] = "BE091010100011234567", cnpj[32] = "00000000000000", ie[32] = "ISENTO";
 static long long coo, ccf, crz, cro = 1, gnf, cer, gt, cancelado, subtotal, pago, desconto;
-static int flags, itens, dia_z;
+static int flags, itens, dia_z, carregada;
 
 static void carrega(void)
 {
+    carregada = 1;
     FILE *f = fopen("BemaFI32.ecf", "r");
     if (!f) return;
     if (fscanf(f, "%31s %31s %31s %lld %lld %lld %lld %lld %lld %lld %lld %lld %lld %d %d %d",
@@ -41,6 +42,8 @@ static int imprime(const char *comando, const char *a, const char *b, const char
         fprintf(f, "%s|%s|%s|%s\n", comando, a ? a : "", b ? b : "", c ? c : "");
         fclose(f);
     }
+    /* a print that reads no counter keeps the memory as the file holds it */
+    if (!carregada) carrega();
     salva();
     return 1;
 }

@@ -94,6 +94,51 @@ Public Class GerenciadorTests
         End Try
     End Sub
 
+    ' J-012-16 and 044's queue: commands other than sales that a till queues for the manager
+    ' (GravaBancoGECF) are carried out by the main window's loop on its own ECF, the Bematech
+    ' restaurant printer's stand-in: a table transfer (0012) is printed with the tables the till
+    ' queued and ends in [G-ECF Realizados] with the ECF's COO; a management report (0002) goes
+    ' through the facade's comparison of the ECF's serial with the licence record, absent here, so
+    ' it is refused, shown in the status label and stays queued
+    <Fact>
+    Public Sub ComandosDoCaixaExecutadosNoECFDoGerenciador()
+        Dim cls = CType(Modulo.GetField("ComCLS").GetValue(Nothing), ClassesMisterChefNet.ClasseFuncoesGerais)
+        Assert.True(cls.ConfiguracaoMrCHEF(True, False))
+        ClassesMisterChefNet.Configuracoes.Config.CaixaNumero = "1"
+        ClassesMisterChefNet.Configuracoes.Config.Config_Perifericos_Numero_ECF = "001"
+        Modulo.GetField("configModelo").SetValue(Nothing, "BEMATECH RESTAURANTE")
+        Modulo.GetField("configSerie").SetValue(Nothing, "BE091010100011234567")
+        Dim transferencia, relatorio As Integer
+        Dim conexao = ClassesMisterChefNet.Configuracoes.Config.ConexaoDados
+        Try
+            Assert.True(cls.GravaBancoGECF(conexao, False, "0012", Now, NumeroInicio:="9641", NumeroFinal:="9642", nsuUsado:=transferencia))
+            Assert.True(cls.GravaBancoGECF(conexao, False, "0002", Now, TextoGER:="MESA 12   R$ 45,00", NomeGerencial:="CONFER. DE MESA", Remoto:=False, nsuUsado:=relatorio))
+            Dim principal = CType(FormatterServices.GetUninitializedObject(GetType(Gerenciador_de_ECF.FRM_Principal)), Gerenciador_de_ECF.FRM_Principal)
+            GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(principal, Nothing)
+            GetType(Gerenciador_de_ECF.FRM_Principal).GetMethod("InitializeComponent", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(principal, Nothing)
+            principal.Inicia()
+            ' the printer's memory (serial, CNPJ, IE, COO, CCF, CRZ, CRO ...) with COO 4321
+            File.WriteAllText("BemaFI32.ecf", "BE091010100011234567 00000000000000 ISENTO 4321 0 0 1 0 0 0 0 0 0 0 0 0")
+            Dim antes As Integer = If(File.Exists("BemaFI32.txt"), File.ReadAllLines("BemaFI32.txt").Length, 0)
+            Ambiente.FechandoMensagens(Sub() principal.ProcessaComandos())
+
+            Assert.Contains("TransferenciaMesa|9641|9642|", File.ReadAllLines("BemaFI32.txt").Skip(antes))
+            Dim feito = Ambiente.Consulta("SELECT [Funcao], [COO] FROM [G-ECF Realizados] WHERE [Nsu] = '" & transferencia & "'").Rows.Cast(Of DataRow).Single()
+            Assert.Equal("0012", CStr(feito(0)))
+            Assert.Equal(4321, CInt(feito(1)))
+            Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [G-ECF Comandos] WHERE [Nsu] = " & transferencia).Rows.Count)
+
+            Assert.StartsWith("Comando 0002 não executado", principal.Controls(0).Text)
+            Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [G-ECF Comandos] WHERE [Nsu] = " & relatorio & " AND [Finalizado] = 0").Rows.Count)
+            Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [G-ECF Realizados] WHERE [Nsu] = '" & relatorio & "'").Rows.Count)
+            principal.Dispose()
+        Finally
+            For Each nsu In {transferencia, relatorio}
+                Ambiente.Consulta("DELETE FROM [G-ECF Comandos] WHERE [Nsu] = " & nsu & "; DELETE FROM [G-ECF Pagamentos] WHERE [Nsu] = " & nsu & "; DELETE FROM [G-ECF Realizados] WHERE [Nsu] = '" & nsu & "'")
+            Next
+        End Try
+    End Sub
+
     ' J-044-2: the settings screen saves the printer's model, port and serial and the drawer's model
     ' (GECF_Update_Configuracao, the question answered Yes), and the manager reads them back
     <Fact>
