@@ -113,7 +113,10 @@ Public Class GECFTests
 
     ' J-012-16 with J-044-1 in G-ECF mode: the till's table bill, paid in cash, is queued for the
     ' manager (FinallyPagamento's GravaBancoGECF, 0001) and the manager's loop prints it on the ECF
-    ' and ends it ([G-ECF Realizados] with the COO and the ECF's series)
+    ' and ends it ([G-ECF Realizados] with the COO and the ECF's series); then a command other than
+    ' a sale, the ECF's CNPJ the till asks for (0018; the management report and the cancellation
+    ' first compare the ECF's serial with the licence record, which no test has), goes the same way
+    ' and the till answers with the CNPJ the manager read
     <Fact>
     Public Sub VendaImpressaPeloGerenciador()
         Ambiente.Consulta("UPDATE [G-ECF Configurações] SET [Modelo ECF] = 'BEMATECH MP4200', [Porta ECF] = 'COM1', [Série Ecf] = '" & Serie & "'")
@@ -123,11 +126,21 @@ Public Class GECFTests
         Dim nsu = CInt(fila.Rows(0)(0))
 
         Dim inicio = Date.Now.AddSeconds(-1)
-        Dim status As String
-        Using principal = Gerenciador()
-            principal.ProcessaComandos()
-            status = principal.Controls(0).Text
-        End Using
+        Dim status As String, cnpj As String
+        ' the manager's ECF memory (serial, CNPJ, IE, COO ...), for the command that follows the sale
+        Dim memoria = If(File.Exists("BemaFI32.ecf"), File.ReadAllText("BemaFI32.ecf"), Nothing)
+        File.WriteAllText("BemaFI32.ecf", "BE091010100011234567 11222333000181 ISENTO 4321 0 0 1 0 0 0 0 0 0 0 0 0")
+        Try
+            Using principal = Gerenciador()
+                principal.ProcessaComandos()
+                status = principal.Controls(0).Text
+                ' then the till asks its ECF's CNPJ (ClasseGECF, 0018) and waits while the manager's
+                ' timer carries the command out on its ECF
+                cnpj = FuncoesDados.UsarECF.CNPJMFD("G-ECF")
+            End Using
+        Finally
+            If memoria Is Nothing Then File.Delete("BemaFI32.ecf") Else File.WriteAllText("BemaFI32.ecf", memoria)
+        End Try
         ' the coupon the ECF's stand-in wrote
         Dim cupom = String.Concat(Directory.GetFiles(".", "*.txt").Where(Function(f) File.GetLastWriteTime(f) >= inicio).Select(Function(f) File.ReadAllText(f)))
         Assert.True(cupom.Contains("992831  18,00000000 1,000UN x 8,00 = 8,00") AndAlso cupom.Contains("992832  18,00000000 1,000UN x 3,50 = 3,50") AndAlso cupom.Contains("PAGAMENTO 01 20,00"), status & ": " & cupom)
@@ -136,6 +149,8 @@ Public Class GECFTests
         Assert.True(feito.Rows.Count = 1, cupom)
         Assert.Equal(Serie, CStr(feito.Rows(0)(0)))
         Assert.Contains("COO:" & CInt(feito.Rows(0)(1)).ToString("000000"), cupom)
+        Assert.Equal("11222333000181", cnpj)
+        Assert.Equal(4321, CInt(Ambiente.Consulta("SELECT [COO] FROM [G-ECF Realizados] WHERE [Funcao] = '0018' AND [Serie ECF] = '" & Serie & "'").Rows.Cast(Of DataRow).Single()(0)))
     End Sub
 
     ' with the manager's settings blank (no printer named in [G-ECF Configurações]), the payment's
