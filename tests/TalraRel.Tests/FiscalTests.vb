@@ -39,9 +39,13 @@ Public Class FiscalTests
         Ambiente.Consulta("UPDATE [Lojas] SET [CNPJ] = '11222333000181', [IBGE Estado] = 35 WHERE [Código Loja] = 1")
         Dim retornos = "C:/Ms/Sellerionet/NFCe/Backup/RET"
         If Directory.Exists(retornos) Then Directory.Delete(retornos, True)
+        ' SEFAZ's notes of a store of its own: the counter sales of other tests authorise numbers of
+        ' the same series in the shared one
+        Dim notas = "SefazInutilizacao"
+        If Directory.Exists(notas) Then Directory.Delete(notas, True)
         Dim mensagens As List(Of String)
         Try
-            Using New FiscalManager.FiscalManager("C:/NFCE/NEW", "http://localhost:9010/", New Sefaz.NotasSefaz("Sefaz"))
+            Using New FiscalManager.FiscalManager("C:/NFCE/NEW", "http://localhost:9010/", New Sefaz.NotasSefaz(notas))
                 mensagens = Tela.Abre(Of FRM_Inutilizacao_Notas_NFCe)(Sub() FuncoesDados.TelaInutilizarNotasNFCe(),
                     Sub(t)
                         CType(Membro(t, "txtNumeroInicial"), Control).Text = "7"

@@ -20,6 +20,9 @@ Public Class GECFTests
 
     Private ReadOnly balcao As New NFCeBalcaoTests()
     Private ReadOnly configuracao As DataRow
+    ' what the till's ECF settings and auxiliary file were before, put back after
+    Private ReadOnly serieAntes As String = Config.ConfigSerieECF, numeroAntes As String = Config.Config_Perifericos_Numero_ECF, estadoAntes As String = Config.ConfigEstado
+    Private ReadOnly auxiliarAntes As String
     Private ReadOnly modulo As Type = GetType(Gerenciador_de_ECF.FRM_Principal).Assembly.GetType("Gerenciador_de_ECF.Modulo")
 
     Public Sub New()
@@ -38,6 +41,7 @@ Public Class GECFTests
         Config.ConfigEstado = "SP"
         Config.Config_Perifericos_Numero_ECF = "001"
         Directory.CreateDirectory(Path.GetDirectoryName(Config.arqECFseg.Replace("\", "/")))
+        auxiliarAntes = If(File.Exists(Config.arqECFseg), File.ReadAllText(Config.arqECFseg), Nothing)
         File.WriteAllText(Config.arqECFseg, "")
         Call New Model.ArquivoAuxiliarEcf With {.NumSerie = Serie, .GrandeTotal = "0", .MD5 = "0"}.RecomporArquivoAuxiliar()
     End Sub
@@ -47,6 +51,10 @@ Public Class GECFTests
         FuncoesDados.ECF_OK = False
         FuncoesDados.ecf_TerminouChecagem = False
         Config.Config_Perifericos_Modelo_ECF = ""
+        Config.ConfigSerieECF = serieAntes
+        Config.Config_Perifericos_Numero_ECF = numeroAntes
+        Config.ConfigEstado = estadoAntes
+        If auxiliarAntes Is Nothing Then File.Delete(Config.arqECFseg) Else File.WriteAllText(Config.arqECFseg, auxiliarAntes)
         Ambiente.Consulta("DELETE FROM [G-ECF Comandos]; DELETE FROM [G-ECF Pagamentos]; DELETE FROM [G-ECF Dados]; DELETE FROM [GECFCartoes]; DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa & "; " &
                           "DELETE FROM [G-ECF Realizados] WHERE [Serie ECF] = '" & Serie & "'; DELETE FROM [ECF Log Local] WHERE [Nº Serie ECF] = '" & Serie & "'; DELETE FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = '" & Serie & "'; " &
                           "UPDATE [G-ECF Configurações] SET [Modelo ECF] = " & Valor(configuracao(0)) & ", [Porta ECF] = " & Valor(configuracao(1)) & ", [Série Ecf] = " & Valor(configuracao(2)))
