@@ -5107,7 +5107,15 @@ CREATE TABLE [PagamentoTefDll] (
 [GuidVenda] varchar(50) NULL,
 [RecebimentoComanda] varchar(100) NULL,
 [NsuHost] varchar(100) NULL,
-[NumeroDocumento] int NULL
+[NumeroDocumento] int NULL,
+[ValorPago] decimal(18,2) NULL,
+[ValorTotal] decimal(18,2) NULL,
+[FormaPagamento] int NULL,
+[BandeiraCartao] varchar(100) NULL,
+[CodigoBandeiraCartao] varchar(20) NULL,
+[ComprovanteCliente] varchar(max) NULL,
+[ComprovanteEstabelecimento] varchar(max) NULL,
+[EntregaProgramada] bit NULL
 )
 GO
 CREATE TABLE [pedido] (

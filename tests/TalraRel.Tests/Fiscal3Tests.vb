@@ -113,42 +113,42 @@ Public Class Fiscal3Tests
         Assert.Equal({"Alíquotas de impostos atualizados, validade até 31/12/2026. Realizar atualização após esta data."}, segunda)
     End Sub
 
-    ' J-054-96: TEF ADM of a sales screen with a DLL TEF (SiTef) chosen in the settings, as the
-    ' counter's item hands it on: the operator's password is taken, and BellaTo finds no SiTef
-    ' client library on this machine: it refuses the session without a box
+    ' J-054-96 with J-061-3: TEF ADM of a sales screen with a DLL TEF (SiTef) chosen in the
+    ' settings, as the counter's item hands it on: the operator's password is taken and the SiTef
+    ' client library's administrative menu cancels a credit card sale it approved and that was
+    ' confirmed (its NSU and amount typed, the cancellation confirmed with Yes): the library holds
+    ' the sale cancelled and the cancellation of its amount
     <Fact>
-    Public Sub TefAdmSemBibliotecaRecusado()
+    Public Sub TefAdmCancelaVendaNoCredito()
         Dim tefAntes = Config.ConfiguracaoTefDll
         Dim bandeirasAntes = Config.DtBandeirasCartao
         Dim senha = Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 1").Rows(0)(0)
         Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & ComSEG.CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
-        Config.ConfiguracaoTefDll = New ClassesMisterChefNet.ConfiguracoesTefDll With {.NomeTef = "SiTef", .Servidor = "localhost", .CodigoLoja = "00000000", .NumeroTerminal = "SE000001", .Porta = "4096", .Protocolo = "", .Estabelecimento = ""}
-        Config.DtBandeirasCartao = New DataTable
+        TefSitefTests.Configura("localhost")
         Dim venda = Guid.NewGuid()
-        Dim digitar As New Queue(Of String)({"1", "4321"})
-        Dim senhas As New Timer With {.Interval = 200}
-        AddHandler senhas.Tick, Sub()
-                                    For Each f In Application.OpenForms.OfType(Of FRM_Senha)().Where(Function(x) x.Visible).ToList()
-                                        If digitar.Count = 0 Then Return
-                                        Tela.Digita(f, digitar.Dequeue())
-                                    Next
-                                End Sub
-        Dim feito As Boolean = True
+        Dim feito As Boolean
         Dim textos As List(Of String)
+        Dim nsu As String
         Try
-            senhas.Start()
+            Dim paga = TefSitefTests.PagaNoCredito(venda, "4703", 25D)
+            Assert.True(paga.Item1, String.Join(" / ", paga.Item2))
+            nsu = CStr(Ambiente.Consulta("SELECT [NsuHost] FROM [PagamentoTefDll] WHERE [GuidVenda] = '" & venda.ToString() & "'").Rows(0)(0))
             Using tela As New Form
-                textos = Mensagens(Sub() feito = FuncoesDados.ProcessarTefViaDll(venda, tela))
+                FuncoesDados.ConfirmarTransacaoTefViaDll(True, "", "4703", tela)
+                textos = TefSitefTests.Conduz(Sub() feito = FuncoesDados.ProcessarTefViaDll(venda, tela), New Queue(Of String)({"2", nsu, "25,00"}), New Queue(Of String)({"1", "4321"}))
             End Using
         Finally
-            senhas.Dispose()
             Config.ConfiguracaoTefDll = tefAntes
             Config.DtBandeirasCartao = bandeirasAntes
+            Ambiente.Consulta("DELETE FROM [PagamentoTefDll] WHERE [GuidVenda] = '" & venda.ToString() & "'")
             Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = " & If(IsDBNull(senha), "NULL", "'" & CStr(senha).Replace("'", "''") & "'") & " WHERE [Código Funcionário] = 1")
         End Try
-        Assert.Equal(0, digitar.Count)
-        Assert.False(feito)
-        Assert.Empty(textos)
+        Dim diag = String.Join(" / ", textos)
+        Assert.True(feito, diag)
+        Assert.Contains("Confirma o cancelamento do NSU " & nsu & " de R$ 25,00?", textos)
+        Assert.Equal("CANCELADA", TefSitefTests.Transacao(nsu)(3))
+        Dim cancelamento = File.ReadAllLines("CliSiTef.txt").Select(Function(l) l.Split(";"c)).Single(Function(c) c(5) = nsu)
+        Assert.Equal({"CANCELAMENTO", "25,00", "CONFIRMADA"}, cancelamento.Skip(1).Take(3))
     End Sub
 
     ' J-054-97/98: Leitura X from the counter sales screen's fiscal menu (its item hands on to
