@@ -261,7 +261,7 @@ static Transacao *procura(long n)
 
 static int administrativa(int *comando, int *tipoCampo, short *minimo, short *maximo, char *buffer, int tamanho)
 {
-    char texto[64];
+    char texto[128];
     Transacao *t;
     switch (passo++) {
     case 0:
