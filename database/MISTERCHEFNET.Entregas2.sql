@@ -68,3 +68,9 @@ AS
 INSERT INTO [PagamentoTefDll] ([ValorPago], [ValorTotal], [GuidVenda], [FormaPagamento], [BandeiraCartao], [CodigoBandeiraCartao], [ComprovanteCliente], [ComprovanteEstabelecimento], [NsuHost], [NumeroDocumento], [EntregaProgramada], [RecebimentoComanda])
 VALUES (@ValorPago, @ValorTotal, @GuidVenda, @FormaPagamento, @BandeiraCartao, @CodigoBandeiraCartao, @ComprovanteCliente, @ComprovanteEstabelecimento, @NsuHost, @NumeroDocumento, @EntregaProgramada, @RecebimentoComanda)
 GO
+CREATE PROCEDURE [PagamentoTefDll_Delete]
+@GuidVenda varchar(50) = NULL
+AS
+-- the card payments of a sale whose document is out and whose transactions were confirmed
+DELETE FROM [PagamentoTefDll] WHERE [GuidVenda] = @GuidVenda
+GO

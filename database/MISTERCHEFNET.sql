@@ -263,9 +263,10 @@ CREATE TABLE [BancosBacen] (
 )
 GO
 CREATE TABLE [BandeirasCartao] (
-[Tef] bit NULL DEFAULT 0,
+[Tef] int NULL DEFAULT 0,
 [CodigoBandeira] int NULL,
-[Descricao] varchar(255) NULL
+[Descricao] varchar(255) NULL,
+[Tipo] smallint NULL
 )
 GO
 CREATE TABLE [BandeirasCartaoAuttar] (

@@ -107,6 +107,11 @@ Partial Public Class FRM_Pagamento
                     End If
                 End If
 
+                ' A card through the TEF by DLL is charged here, in its own dialogue, before anything
+                ' is closed; its transactions stay pending until the document is out (or the screen
+                ' closes and undoes them). Left unpaid, nothing goes on.
+                If TipoTEF = "DLL" AndAlso Not ProcessarTefViaDll(arzCOOUsado, New Guid(guidVendaGravarTexto), CalculaTotalPago() - C_decCampo(txtCartao.Text)) Then Exit Function
+
                 If ComCLS.FrmVenda <> "Entrega" And ComCLS.FrmVenda <> "Crédito" Then
                     If ComCLS.UsandoECF = False Then
                         If ComCLS.Config_Pedir_Dados_Consumidor_NFD = True And ComCLS.FrmVenda <> "Balcão Touch" Then
@@ -538,6 +543,7 @@ Finallysucess:
                     End If
                     GuidNFCe = EmissaoNFCe.GuidNFCe
                     arzCOOUsado = retEmissaoNFCe.NumeroNota.ToString
+                    ImprimirTefNaoFiscalPorDll(guidVendaGravarTexto)
                     If resultadoTEF IsNot Nothing Then
                         ComCLS.ComprovanteTEFNaoFiscalImprime(Config.ConexaoDadosLocal, "CAIXA", "C:\ms\misterchefnet\misterchefnet.ini", resultadoTEF, retEmissaoNFCe.NumeroNota, retEmissaoNFCe.NumeroSerie, 1, False)
                         TEFFactory.GetInstance().ConcluirTransacaoPendente()
@@ -807,6 +813,8 @@ EsperandoCOO:
                     End If
 
 SaltaFuncaoTEF:
+                    ' the TEF by DLL's slips go to the ECF after the coupon, then it is confirmed
+                    FinalizarTefDll(guidVendaGravarTexto, True)
                     If ComFDLE.clOkFidelidade = True And ComFDLE.newClienteFidelidade = True Then
                         ' The flag is cleared before activation, so a later press will not try to
                         ' activate the same card again even if this attempt fails.
@@ -1050,6 +1058,7 @@ ImprimeContraVale:
                         End If
                     End If
                 End If
+                ImprimirTefNaoFiscalPorDll(guidVendaGravarTexto)
 
 ' The ECF, delivery and non-ECF paths all join here.
 Finallycompachados:

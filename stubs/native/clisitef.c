@@ -331,13 +331,20 @@ int ContinuaFuncaoSiTefInterativo(int *comando, int *tipoCampo, short *minimo, s
     return r;
 }
 
+/* the same fiscal document: its number as the program keeps it, as a number (none is 0, 0042 is 42) */
+static int mesmoDocumento(const char *a, const char *b)
+{
+    if (strcmp(a, b) == 0) return 1;
+    return strspn(a, "0123456789") == strlen(a) && strspn(b, "0123456789") == strlen(b) && atol(a) == atol(b);
+}
+
 /* confirms (1) or undoes (0) the pending transactions of the fiscal document */
 int FinalizaTransacaoSiTefInterativo(short confirma, const char *numeroDocumento, const char *dataFiscal, const char *horarioFiscal)
 {
     const char *doc = numeroDocumento ? numeroDocumento : "";
     carrega();
     for (int i = 0; i < ntrans; i++)
-        if (strcmp(trans[i].situacao, "PENDENTE") == 0 && strcmp(trans[i].documento, doc) == 0)
+        if (strcmp(trans[i].situacao, "PENDENTE") == 0 && mesmoDocumento(trans[i].documento, doc))
             snprintf(trans[i].situacao, sizeof trans[i].situacao, "%s", confirma ? "CONFIRMADA" : "DESFEITA");
     grava();
     return 0;

@@ -138,6 +138,7 @@ Public Class Fiscal3Tests
                 textos = TefSitefTests.Conduz(Sub() feito = FuncoesDados.ProcessarTefViaDll(venda, tela), New Queue(Of String)({"2", nsu, "25,00"}), New Queue(Of String)({"1", "4321"}))
             End Using
         Finally
+            TefSitefTests.Restaura()
             Config.ConfiguracaoTefDll = tefAntes
             Config.DtBandeirasCartao = bandeirasAntes
             Ambiente.Consulta("DELETE FROM [PagamentoTefDll] WHERE [GuidVenda] = '" & venda.ToString() & "'")

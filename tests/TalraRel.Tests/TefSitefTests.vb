@@ -6,8 +6,8 @@ Imports Xunit
 ''' <summary>
 ''' TEF by DLL with SiTef chosen in the TEF settings (061's Sitef), against the client library's
 ''' stand-in (stubs/native clisitef.c), whose transactions are CliSiTef.txt in the working folder.
-''' The settings and the card types are set as the start leaves them; 061's screens are answered as
-''' the operator answers them.
+''' The settings and the card brands are in their tables and loaded as the start loads them; 061's
+''' screens are answered as the operator answers them.
 ''' </summary>
 Public Class TefSitefTests
     Implements IDisposable
@@ -23,20 +23,27 @@ Public Class TefSitefTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Restaura()
         Config.ConfiguracaoTefDll = tefAntes
         Config.DtBandeirasCartao = bandeirasAntes
         Tela.Fim()
     End Sub
 
-    ''' <summary>SiTef on the server given, and its credit card type (3) among the store's card types.</summary>
+    ''' <summary>
+    ''' SiTef chosen in the TEF settings, on the server given, with its credit card brand (3) among
+    ''' its card brands, loaded as the start loads them (LerConfiguracoesTefDll).
+    ''' </summary>
     Friend Shared Sub Configura(ByVal servidor As String)
-        Config.ConfiguracaoTefDll = New ClassesMisterChefNet.ConfiguracoesTefDll With {.NomeTef = "SiTef", .Servidor = servidor, .CodigoLoja = "00000000", .NumeroTerminal = "SE000001", .Porta = "4096", .Protocolo = "", .Estabelecimento = "", .NumeroVias = 2}
-        Dim bandeiras As New DataTable
-        bandeiras.Columns.Add("CodigoBandeira")
-        bandeiras.Columns.Add("Descricao")
-        bandeiras.Columns.Add("Tipo", GetType(Integer))
-        bandeiras.Rows.Add("3", "CREDITO TEF", 2)
-        Config.DtBandeirasCartao = bandeiras
+        Ambiente.Consulta("UPDATE [ConfiguracoesTef] SET [TefSelecionado] = CASE WHEN [NomeTef] = 'SITEF' THEN 1 ELSE 0 END; " &
+                          "UPDATE [ConfiguracoesTef] SET [Servidor] = '" & servidor & "', [CodigoLoja] = 1, [NumeroTerminal] = 1, [Porta] = 4096 WHERE [NomeTef] = 'SITEF'; " &
+                          "DELETE FROM [BandeirasCartao]; INSERT INTO [BandeirasCartao] ([Tef], [CodigoBandeira], [Descricao], [Tipo]) SELECT [Id], 3, 'CREDITO TEF', 2 FROM [ConfiguracoesTef] WHERE [NomeTef] = 'SITEF'")
+        ComCLS.LerConfiguracoesTefDll(Config.ConexaoDados)
+    End Sub
+
+    ''' <summary>The TEF settings as the database's setup leaves them: the traditional TEF chosen, no card brands.</summary>
+    Friend Shared Sub Restaura()
+        Ambiente.Consulta("UPDATE [ConfiguracoesTef] SET [TefSelecionado] = CASE WHEN [NomeTef] = 'Outros' THEN 1 ELSE 0 END; " &
+                          "UPDATE [ConfiguracoesTef] SET [Servidor] = NULL, [CodigoLoja] = 0, [NumeroTerminal] = 0, [Porta] = 0 WHERE [NomeTef] = 'SITEF'; DELETE FROM [BandeirasCartao]")
     End Sub
 
     ''' <summary>
@@ -130,6 +137,39 @@ Public Class TefSitefTests
             Assert.Contains("NSU " & nsu, CStr(linha(via)))
             Assert.Contains("************4321", CStr(linha(via)))
         Next
+    End Sub
+
+    ' 054's card payment by DLL: NFCeBalcaoTests' counter sale of 11,50 paid on the payment screen's
+    ' TEF item (F11) with SiTef chosen: the amount offered and the credit card chosen, the card's last
+    ' digits typed in the library's dialogue; the note is authorised, the slip naming the library's
+    ' NSU goes to the till's printer, the library holds the 11,50 confirmed, and the sale ends paid by
+    ' card with no payment left pending
+    <Fact>
+    Public Sub BalcaoPagoNoCreditoPelaDll()
+        Dim antes = If(File.Exists("CliSiTef.txt"), File.ReadAllLines("CliSiTef.txt"), {})
+        Dim spool = If(Directory.Exists("C:/Ms/Spool"), Directory.GetFiles("C:/Ms/Spool"), {})
+        Dim mensagens, textos As New List(Of String)
+        Dim certificado = "LOJA DLL " & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+        Using New NFCeBalcaoTests()
+            Tela.Pdv("128")
+            CertificadoDeTeste.PoeNaLoja(certificado)
+            Try
+                Ambiente.Consulta("UPDATE [Lojas] SET [NOMECERTIFICADO] = 'CN=" & certificado & "' WHERE [Código Loja] = 1; " &
+                                  "INSERT INTO [Cartões Crédito] ([Código Cartão], [Nome Cartão], [Loja], [Tipo Cartão], [No Dias], [Desconto], [Fechar Data Caixa], [OperadoraCartao]) VALUES (993, 'CREDITO TEF', 1, 'CRÉDITO', 30, 0, 0, '3')")
+                mensagens = NFCeBalcaoTests.VendeEPaga(400, Sub(f) f.BeginInvoke(New Action(Sub() textos = Conduz(Sub() f.GetType().GetMethod("btnMenuTEFPadrao_ItemClick", Tela.Flags).Invoke(f, {Nothing, Nothing}), New Queue(Of String)({"2", "4321"})))))
+            Finally
+                CertificadoDeTeste.Remove("CN=" & certificado)
+                Ambiente.Consulta("DELETE FROM [Cartões Crédito] WHERE [Código Cartão] = 993")
+            End Try
+            Dim diag = String.Join(" / ", mensagens.Concat(textos))
+            Dim transacao = Assert.Single(File.ReadAllLines("CliSiTef.txt").Except(antes)).Split(";"c)
+            Assert.True({"CREDITO", "11,50", "CONFIRMADA"}.SequenceEqual(transacao.Skip(1).Take(3)), String.Join(";", transacao) & ": " & diag)
+            Assert.Contains(Directory.GetFiles("C:/Ms/Spool").Except(spool), Function(a) File.ReadAllText(a).Contains("NSU " & transacao(0)))
+            ' the sale left the open table, paid by card in the register, with no card payment left pending
+            Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [Movimentação] WHERE [Código Produto] IN (992831, 992832)").Rows.Count)
+            Assert.Equal(11.5D, CDec(Ambiente.Consulta("SELECT [Valor Total] FROM [Recebimentos] WHERE [Nº Caixa] = 128 AND [Cartão] = 1").Rows(0)(0)))
+            Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [PagamentoTefDll] WHERE [GuidVenda] IN (SELECT [GuidVenda] FROM [Produto] WHERE [Nº Caixa] = 128)").Rows.Count)
+        End Using
     End Sub
 
     ' J-061-1's error path: the settings name no server: the library refuses the communication, the
