@@ -263,9 +263,10 @@ CREATE TABLE [BancosBacen] (
 )
 GO
 CREATE TABLE [BandeirasCartao] (
-[Tef] bit NULL DEFAULT 0,
+[Tef] int NULL DEFAULT 0,
 [CodigoBandeira] int NULL,
-[Descricao] varchar(255) NULL
+[Descricao] varchar(255) NULL,
+[Tipo] smallint NULL
 )
 GO
 CREATE TABLE [BandeirasCartaoAuttar] (
@@ -5107,7 +5108,15 @@ CREATE TABLE [PagamentoTefDll] (
 [GuidVenda] varchar(50) NULL,
 [RecebimentoComanda] varchar(100) NULL,
 [NsuHost] varchar(100) NULL,
-[NumeroDocumento] int NULL
+[NumeroDocumento] int NULL,
+[ValorPago] decimal(18,2) NULL,
+[ValorTotal] decimal(18,2) NULL,
+[FormaPagamento] int NULL,
+[BandeiraCartao] varchar(100) NULL,
+[CodigoBandeiraCartao] varchar(20) NULL,
+[ComprovanteCliente] varchar(max) NULL,
+[ComprovanteEstabelecimento] varchar(max) NULL,
+[EntregaProgramada] bit NULL
 )
 GO
 CREATE TABLE [pedido] (
