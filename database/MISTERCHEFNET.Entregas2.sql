@@ -50,3 +50,21 @@ AS
 -- the card payments the TEF DLL made for one sale, in the order they were made
 SELECT * FROM [PagamentoTefDll] WHERE [GuidVenda] = @GuidVenda ORDER BY [NumeroDocumento]
 GO
+CREATE PROCEDURE [PagamentoTefDll_Gravar]
+@ValorPago decimal(18,2) = NULL,
+@ValorTotal decimal(18,2) = NULL,
+@GuidVenda varchar(50) = NULL,
+@FormaPagamento int = NULL,
+@BandeiraCartao varchar(100) = NULL,
+@CodigoBandeiraCartao varchar(20) = NULL,
+@ComprovanteCliente text = NULL,
+@ComprovanteEstabelecimento text = NULL,
+@NsuHost varchar(100) = NULL,
+@NumeroDocumento varchar(20) = NULL,
+@EntregaProgramada bit = 0,
+@RecebimentoComanda bit = 0
+AS
+-- one card payment the TEF DLL approved for a sale, as PagamentoTefDll_Seleciona reads it back
+INSERT INTO [PagamentoTefDll] ([ValorPago], [ValorTotal], [GuidVenda], [FormaPagamento], [BandeiraCartao], [CodigoBandeiraCartao], [ComprovanteCliente], [ComprovanteEstabelecimento], [NsuHost], [NumeroDocumento], [EntregaProgramada], [RecebimentoComanda])
+VALUES (@ValorPago, @ValorTotal, @GuidVenda, @FormaPagamento, @BandeiraCartao, @CodigoBandeiraCartao, @ComprovanteCliente, @ComprovanteEstabelecimento, @NsuHost, NULLIF(@NumeroDocumento, ''), @EntregaProgramada, @RecebimentoComanda)
+GO

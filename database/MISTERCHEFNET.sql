@@ -270,7 +270,9 @@ CREATE TABLE [BandeirasCartao] (
 GO
 CREATE TABLE [BandeirasCartaoAuttar] (
 [COD_BANDEIRA] int NULL,
-[NOME_BANDEIRA] varchar(100) NULL
+[NOME_BANDEIRA] varchar(100) NULL,
+[COD_AUTRZ] varchar(20) NULL,
+[NOME_AUTRZ] varchar(100) NULL
 )
 GO
 CREATE TABLE [CAD_PAFECF] (
@@ -5107,7 +5109,15 @@ CREATE TABLE [PagamentoTefDll] (
 [GuidVenda] varchar(50) NULL,
 [RecebimentoComanda] varchar(100) NULL,
 [NsuHost] varchar(100) NULL,
-[NumeroDocumento] int NULL
+[NumeroDocumento] int NULL,
+[ValorPago] decimal(18,2) NULL,
+[ValorTotal] decimal(18,2) NULL,
+[FormaPagamento] int NULL,
+[BandeiraCartao] varchar(100) NULL,
+[CodigoBandeiraCartao] varchar(20) NULL,
+[ComprovanteCliente] text NULL,
+[ComprovanteEstabelecimento] text NULL,
+[EntregaProgramada] bit NULL
 )
 GO
 CREATE TABLE [pedido] (
