@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
 
@@ -22,7 +21,7 @@ Public Class TefDllAuttarTests
         bandeirasAntes = Config.DtBandeirasCartao
         ' the TEF settings as Configuracoes_Tef_Seleciona leaves them, and the brand table as read then
         Config.ConfiguracaoTefDll = New ClassesMisterChefNet.ConfiguracoesTefDll With {.NomeTef = "Auttar", .Servidor = "localhost", .CodigoLoja = "1", .NumeroTerminal = "1", .Porta = "4096", .Protocolo = "", .Estabelecimento = "1"}
-        Ambiente.Consulta("DELETE FROM [BandeirasCartaoAuttar] WHERE [COD_AUTRZ] = '999'; INSERT INTO [BandeirasCartaoAuttar] ([COD_BANDEIRA], [NOME_BANDEIRA], [COD_AUTRZ], [NOME_AUTRZ]) VALUES (47, 'CREDITO CTF', '999', 'REDE CTF LOCAL')")
+        Ambiente.Consulta("DELETE FROM [BandeirasCartaoAuttar] WHERE [COD_AUTRZ] = '999'; INSERT INTO [BandeirasCartaoAuttar] ([COD_BANDEIRA], [NOME_BANDEIRA], [COD_AUTRZ], [NOME_AUTRZ]) VALUES (31, 'CREDITO CTF', '999', 'REDE CTF LOCAL')")
         Config.DtBandeirasCartao = Ambiente.Consulta("SELECT * FROM BandeirasCartaoAuttar")
     End Sub
 
@@ -42,7 +41,6 @@ Public Class TefDllAuttarTests
     Public Sub EntregaPagaNoCreditoAuttar()
         Dim antes = If(File.Exists(Transacoes), File.ReadAllLines(Transacoes).Length, 0)
         Dim textos As New List(Of String)
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
         Dim operador As New Timer With {.Interval = 200}
         AddHandler operador.Tick, Sub()
                                       For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
@@ -50,10 +48,11 @@ Public Class TefDllAuttarTests
                                               textos.Add(CStr(Tela.Membro(f, "msgbox_text")))
                                               CType(Tela.Membro(f, "buttons"), Button())(0).PerformClick()
                                           ElseIf TypeOf f Is BellaTo.UI.frmValorPagamento Then
-                                              CType(Tela.Membro(f, "btnContinua"), Control).GetType().GetMethod("OnClick", flags).Invoke(Tela.Membro(f, "btnContinua"), {EventArgs.Empty})
+                                              ' the amount offered, as Continua takes it
+                                              CType(Tela.Membro(f, "btnContinua"), Button).PerformClick()
                                           ElseIf TypeOf f Is BellaTo.UI.frmSelecionaGenerica Then
                                               ' 2 - CARTÃO DE CRÉDITO
-                                              f.GetType().GetMethod("OnKeyDown", flags).Invoke(f, {New KeyEventArgs(Keys.D2)})
+                                              f.GetType().GetMethod("OnKeyDown", Tela.Flags).Invoke(f, {New KeyEventArgs(Keys.D2)})
                                           End If
                                       Next
                                   End Sub
@@ -62,8 +61,8 @@ Public Class TefDllAuttarTests
         operador.Start()
         Try
             Using tela As New Form
-                feito = FuncoesDados.ProcessarTefViaDll("4701", venda, 0D, 0D, total, tela, False, "")
-                FuncoesDados.ConfirmarTransacaoTefViaDll(True, "01", "4701", tela)
+                feito = FuncoesDados.ProcessarTefViaDll("5120", venda, 0D, 0D, total, tela, False, "")
+                FuncoesDados.ConfirmarTransacaoTefViaDll(True, "01", "5120", tela)
             End Using
         Finally
             operador.Dispose()
@@ -72,12 +71,12 @@ Public Class TefDllAuttarTests
         Assert.True(feito, diag)
         ' nsu;operation;cents;authorisation;date;time;number;document;state;cancelled nsu
         Dim transacao = Assert.Single(File.ReadAllLines(Transacoes).Skip(antes)).Split(";"c)
-        Assert.Equal({"112", "1150", "01", "4701", "CONFIRMADA"}, {transacao(1), transacao(2), transacao(6), transacao(7), transacao(8)})
+        Assert.Equal({"112", "1150", "01", "5120", "CONFIRMADA"}, {transacao(1), transacao(2), transacao(6), transacao(7), transacao(8)})
         Dim pagamento = Ambiente.Consulta("SELECT [ValorPago], [NsuHost], [CodigoBandeiraCartao], [BandeiraCartao], [ComprovanteCliente], [FormaPagamento] FROM [PagamentoTefDll] WHERE [GuidVenda] = '" & venda.ToString() & "'")
         Assert.Equal(1, pagamento.Rows.Count)
         Assert.Equal(11.5D, CDec(pagamento.Rows(0)("ValorPago")))
         Assert.Equal(transacao(0), CStr(pagamento.Rows(0)("NsuHost")))
-        Assert.Equal({"47", "CREDITO CTF", "112"}, {CStr(pagamento.Rows(0)("CodigoBandeiraCartao")), CStr(pagamento.Rows(0)("BandeiraCartao")), CStr(pagamento.Rows(0)("FormaPagamento"))})
+        Assert.Equal({"31", "CREDITO CTF", "112"}, {CStr(pagamento.Rows(0)("CodigoBandeiraCartao")), CStr(pagamento.Rows(0)("BandeiraCartao")), CStr(pagamento.Rows(0)("FormaPagamento"))})
         Assert.Contains("NSU " & transacao(0), CStr(pagamento.Rows(0)("ComprovanteCliente")))
         Assert.Contains("VALOR R$ 11,50", CStr(pagamento.Rows(0)("ComprovanteCliente")))
     End Sub
