@@ -271,7 +271,9 @@ CREATE TABLE [BandeirasCartao] (
 GO
 CREATE TABLE [BandeirasCartaoAuttar] (
 [COD_BANDEIRA] int NULL,
-[NOME_BANDEIRA] varchar(100) NULL
+[NOME_BANDEIRA] varchar(100) NULL,
+[COD_AUTRZ] varchar(20) NULL,
+[NOME_AUTRZ] varchar(100) NULL
 )
 GO
 CREATE TABLE [CAD_PAFECF] (
