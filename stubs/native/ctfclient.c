@@ -12,7 +12,7 @@
    the cancellation of a debit or credit transaction, asks its date, NSU and amount (7161, 7012,
    7005) and cancels a confirmed one it approved (else result 5372). A field or list left by the
    operator asks whether the operation is cancelled. finalizaTransacaoCTF confirms ("1") or undoes
-   the pending transaction of the number given (else the last pending one). The transactions are
+   the pending transaction of the number given. The transactions are
    kept in CTFClient.txt in the working folder, one a line:
        nsu;operation;cents;authorisation;yyyymmdd;hhmm;number;document;state;cancelled nsu
    state PENDENTE, CONFIRMADA, DESFEITA or CANCELADA (a sale whose cancellation was confirmed). */
@@ -319,14 +319,11 @@ void continuaTransacaoCTF(char *retorno, char *comando, char *codigoSubCampo, ch
 void finalizaTransacaoCTF(char *retorno, const char *confirmarTransacao, const char *numeroTransacao,
                           const char *dataFiscal)
 {
-    int achada = -1, outra = -1;
+    int achada = -1;
     ler();
     for (int i = 0; i < total; i++)
-        if (strcmp(lista[i].situacao, "PENDENTE") == 0) {
-            if (numeroTransacao && strcmp(lista[i].numero, numeroTransacao) == 0) achada = i;
-            outra = i;
-        }
-    if (achada < 0) achada = outra;
+        if (strcmp(lista[i].situacao, "PENDENTE") == 0 && numeroTransacao && strcmp(lista[i].numero, numeroTransacao) == 0)
+            achada = i;
     if (achada < 0) { copia(retorno, "21", 3); return; }
     int confirma = confirmarTransacao && strcmp(confirmarTransacao, "1") == 0;
     copia(lista[achada].situacao, confirma ? "CONFIRMADA" : "DESFEITA", sizeof lista[achada].situacao);

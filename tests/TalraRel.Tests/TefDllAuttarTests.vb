@@ -19,13 +19,17 @@ Public Class TefDllAuttarTests
         Tela.Retaguarda()
         tefAntes = Config.ConfiguracaoTefDll
         bandeirasAntes = Config.DtBandeirasCartao
-        ' the TEF settings as Configuracoes_Tef_Seleciona leaves them, and the brand table as read then
-        Config.ConfiguracaoTefDll = New ClassesMisterChefNet.ConfiguracoesTefDll With {.NomeTef = "Auttar", .Servidor = "localhost", .CodigoLoja = "1", .NumeroTerminal = "1", .Porta = "4096", .Protocolo = "", .Estabelecimento = "1"}
-        Ambiente.Consulta("DELETE FROM [BandeirasCartaoAuttar] WHERE [COD_AUTRZ] = '999'; INSERT INTO [BandeirasCartaoAuttar] ([COD_BANDEIRA], [NOME_BANDEIRA], [COD_AUTRZ], [NOME_AUTRZ]) VALUES (31, 'CREDITO CTF', '999', 'REDE CTF LOCAL')")
-        Config.DtBandeirasCartao = Ambiente.Consulta("SELECT * FROM BandeirasCartaoAuttar")
+        ' Auttar chosen in the TEF settings with the stand-in's network among its brands, loaded as
+        ' the start loads them (LerConfiguracoesTefDll)
+        Ambiente.Consulta("UPDATE [ConfiguracoesTef] SET [TefSelecionado] = CASE WHEN [NomeTef] = 'AUTTAR' THEN 1 ELSE 0 END; " &
+                          "UPDATE [ConfiguracoesTef] SET [Servidor] = 'localhost', [CodigoLoja] = 1, [NumeroTerminal] = 1, [Porta] = 4096, [Estabelecimento] = 1 WHERE [NomeTef] = 'AUTTAR'; " &
+                          "DELETE FROM [BandeirasCartaoAuttar] WHERE [COD_AUTRZ] = '999'; INSERT INTO [BandeirasCartaoAuttar] ([COD_BANDEIRA], [NOME_BANDEIRA], [COD_AUTRZ], [NOME_AUTRZ]) VALUES (31, 'CREDITO CTF', '999', 'REDE CTF LOCAL')")
+        ComCLS.LerConfiguracoesTefDll(Config.ConexaoDados)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        TefSitefTests.Restaura()
+        Ambiente.Consulta("UPDATE [ConfiguracoesTef] SET [Servidor] = NULL, [CodigoLoja] = 0, [NumeroTerminal] = 0, [Porta] = 0, [Estabelecimento] = NULL WHERE [NomeTef] = 'AUTTAR'")
         Config.ConfiguracaoTefDll = tefAntes
         Config.DtBandeirasCartao = bandeirasAntes
         Ambiente.Consulta("DELETE FROM [BandeirasCartaoAuttar] WHERE [COD_AUTRZ] = '999'")
