@@ -352,7 +352,7 @@ namespace Pelvatra.PowerTouch
 			{
 				// The previously held image is disposed here, on the same ownership rule as the
 				// other image setters.
-				if (m_imgUpImage != null)
+				if (m_imgUpImage != null && m_imgUpImage != value)
 				{
 					m_imgUpImage.Dispose();
 				}
