@@ -115,13 +115,14 @@ namespace Pelvatra.PowerTouch
         [Description("Returns/sets the font for the text when the PowerButton object is pressed down or toggled when the ToggleButton property is set to 'True'.")]
         public Font DownFont {
             set {
-                // The setter disposes the font it held before taking the new one, so the button
-                // owns its DownFont. A font passed in must not still be in use elsewhere, and
-                // assigning the same instance again disposes the font that is then stored. Null is
-                // accepted and only skips the dispose on the next set.
+                // The setter keeps its own copy of the font passed in and disposes the copy it held
+                // before, so the button owns its DownFont. Assigning the stored instance again
+                // keeps it as it is. Null is accepted and only skips the dispose on the next set.
+                if( object.ReferenceEquals(this.m_fntDownFont, value) )
+					return;
                 if( this.m_fntDownFont != null )
 					this.m_fntDownFont.Dispose();
-                this.m_fntDownFont = value;
+                this.m_fntDownFont = value == null ? null : (Font)value.Clone();
                 // A redraw is only needed while the down look is showing: during a mouse press, or
                 // while a toggle button is latched down.
                 if( this.m_bMousePressed || (this.m_bToggleButton && this.m_bTogglePressed) )
