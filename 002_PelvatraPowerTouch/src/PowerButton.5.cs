@@ -589,8 +589,8 @@ namespace Pelvatra.PowerTouch
         protected override bool ProcessCmdKey(ref System.Windows.Forms.Message msg, Keys keyData)
         {
             // Enter opens the drop-down menu only when the button is active, enabled, visible and
-            // has at least one item. Otherwise false lets the form handle Enter, for example as
-            // the AcceptButton.
+            // has at least one item. Otherwise the base handling lets the form handle Enter, for
+            // example as the AcceptButton.
             if ((m_bMenu && (m_miMenuItems != null)) && ((m_miMenuItems.Count > 0) && ((m_nMenuButtonStyle == PowerButtonEnum.asdMenuButtonStyle.DropdownMenu) && ((m_bActive) && (keyData == Keys.Return)))))
             {
                 IntPtr irtTestHwnd = this.Handle;
@@ -604,7 +604,7 @@ namespace Pelvatra.PowerTouch
                     }
                 }
             }
-            return false;
+            return base.ProcessCmdKey(ref msg, keyData);
         }
 
         protected override void OnDoubleClick(EventArgs e)
@@ -788,7 +788,7 @@ namespace Pelvatra.PowerTouch
                 {
                     if (m_nMenuButtonStyle == PowerButtonEnum.asdMenuButtonStyle.DropdownList)
                     {
-                        if (MenuButtonSize.Contains(pt))
+                        if (MenuButtonBounds.Contains(pt))
                         {
                             base.OnMouseDown(e);
                             if (m_bDisposed)
@@ -1042,10 +1042,10 @@ namespace Pelvatra.PowerTouch
                 byte translucentStyle = (byte)this.m_nTranslucentStyle;
                 if ((translucentStyle > 0) && (translucentStyle <= 2))
                 {
-                    // Translucent styles 1 and 2 add 0x20 to the window style when the handle is
-                    // created. A style changed later only takes effect once the handle is created
-                    // again.
-                    createParams.Style |= 0x20;
+                    // Translucent styles 1 and 2 add 0x20 to the extended window style when the
+                    // handle is created. A style changed later only takes effect once the handle is
+                    // created again.
+                    createParams.ExStyle |= 0x20;
                 }
                 return createParams;
             }
