@@ -96,7 +96,8 @@ namespace Classes
 
             if (this.instanciaDadosRemoto.Length > 0)
             {
-                this.strConexaoDadosRemoto = @"data source=" + this.servidorBancoDadosRemoto + @"\" + this.instanciaDadosRemoto + ";database=SELLERIONET; UID=" + this.usuarioDadosRemoto + "; pwd=" + this.senhaDadosRemoto + ";Pooling = false;";
+                this.strConexaoDadosRemoto = @"data source=" + this.servidorBancoDadosRemoto + @"\" + this.instanciaDadosRemoto + ";database=" + this.bancoDados + "; UID=" + this.usuarioDadosRemoto + "; pwd=" + this.senhaDadosRemoto + ";Pooling = false;";
+                this.strConexaoDadosFotosRemoto = @"data source=" + this.servidorBancoDadosRemoto + @"\" + this.instanciaDadosRemoto + ";database=SELLERIONETFOTOS; UID=" + this.usuarioDadosRemoto + "; pwd=" + this.senhaDadosRemoto + ";Pooling = false;";
             }
 
             if (this.instanciaDadosRemoto.Length > 0)
@@ -117,6 +118,7 @@ namespace Classes
             if (this.instanciaDadosLocal.Length > 0)
             {
                 this.conexaoDadosLocal = @"data source=" + this.servidorDadosLocal + @"\" + this.instanciaDadosLocal + ";database=SELLERIONET; UID=" + this.usuarioDadosLocal + "; pwd=" + this.senhaDadosLocal + ";Pooling = false;";
+                this.conexaoDadosLocalMaster = @"data source=" + this.servidorDadosLocal + @"\" + this.instanciaDadosLocal + ";database=master; UID=" + this.usuarioDadosLocal + "; pwd=" + this.senhaDadosLocal + ";Pooling = false;";
             }
 
             this.dtSourceMDB = System.Environment.MachineName;
@@ -129,6 +131,7 @@ namespace Classes
             if (this.dtInstanciaMDB.Length > 0)
             {
                 this.conexaoMDB = "data source=" + this.dtSourceMDB + "\\" + this.dtInstanciaMDB + ";database=" + this.dtBaseMDB + "; UID=" + this.userIdMDB + "; pwd=" + this.pwdIdMDB + ";Pooling = false;";
+                this.ConexaoMDBMaster = "data source=" + this.dtSourceMDB + "\\" + this.dtInstanciaMDB + ";database=master; UID=" + this.userIdMDB + "; pwd=" + this.pwdIdMDB + ";Pooling = false;";
             }
 
             this.Loja = IniFileManager.ReadString(path,"Dados do Cliente","Loja");
