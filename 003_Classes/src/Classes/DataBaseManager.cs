@@ -79,6 +79,7 @@ namespace Classes
                 TimeSpan ts = init_time - final_time;
                 Funcoes.AddSqlError(query, ts.ToString(), Funcoes.statusExecucaoCommand.ERRO, false);
                 Funcoes.AddLogError(ex);
+                throw;
             }
         }
 
@@ -389,9 +390,9 @@ namespace Classes
 
             }
 
-            // The local connection is closed on both paths, including the web path, which never
-            // opened it.
-            Conexao.CloseConnection();
+            // The local connection is closed only on the local path; the web path never opened it.
+            if (!TemWeb)
+                Conexao.CloseConnection();
             return retDataSetSql;
 
         }
@@ -498,7 +499,8 @@ namespace Classes
             retDataSetFields = null;
             index = 0;
 
-            Conexao.CloseConnection();
+            if (trans == null)
+                Conexao.CloseConnection();
             return listFields;
         }
 
@@ -653,7 +655,7 @@ namespace Classes
 
         /// <summary>
         /// Transactional variant. Only the local store query uses the transaction. The finally
-        /// block still closes the shared connection, which affects the caller's transaction.
+        /// block closes the shared connection only when no transaction is given.
         /// </summary>
         public static bool VerificaAtualizacaoCardapio(string loja, SqlTransaction trans)
         {
@@ -710,7 +712,8 @@ namespace Classes
             }
             finally
             {
-                Conexao.CloseConnection();
+                if (trans == null)
+                    Conexao.CloseConnection();
             }
             return isUpdate;
         }
