@@ -225,7 +225,7 @@ namespace Classes
 
             if (type == "BIT")
             {
-                if (valorInserir.ToUpper() == "FALSE")
+                if (valorInserir.ToUpper() == "FALSE" || valorInserir.Trim() == "0" || valorInserir == "null")
                     valorInserir = "0";
                 else valorInserir = "1";
             }
