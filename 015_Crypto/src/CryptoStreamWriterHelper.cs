@@ -54,6 +54,10 @@ namespace Crypto
                 {
                     key = cryptoHelper.AsymDecrypt(keyString);
                     iv = cryptoHelper.AsymDecrypt(ivString);
+                    if (key == null || iv == null)
+                    {
+                        throw new CryptographicException("Unable to decrypt the file keys with the supplied certificate.");
+                    }
                 }
                 else
                 {
