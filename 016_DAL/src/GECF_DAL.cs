@@ -268,6 +268,10 @@ namespace DAL
             {
                 throw ex;
             }
+            finally
+            {
+                if (sql != null) sql.Close();
+            }
         }
 
         /// <summary>
@@ -307,6 +311,10 @@ namespace DAL
             catch (Exception ex)
             {
                 throw ex;
+            }
+            finally
+            {
+                if (sql != null) sql.Close();
             }
         }
 
