@@ -232,10 +232,10 @@ namespace EmissorEletronico.Business
                 }
 
                 // The postal code is optional. Its length is checked only when it is filled, and a
-                // length of 8 or less is reported as invalid.
+                // length of less than 8 is reported as invalid.
                 if (!String.IsNullOrWhiteSpace(destinatarioRemetenteCompletoDTO.Endereco.CEP))
                 {
-                    if (destinatarioRemetenteCompletoDTO.Endereco.CEP.Length <= 8)
+                    if (destinatarioRemetenteCompletoDTO.Endereco.CEP.Length < 8)
                     {
                         detalheErroNFeList.Add(new DetalheErroNFe()
                         {
