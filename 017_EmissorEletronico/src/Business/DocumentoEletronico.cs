@@ -140,10 +140,10 @@ namespace EmissorEletronico.Business
                     // Each item's share is proportional to its part of the block value and
                     // truncated to two decimals. The amount added is capped at the item's own
                     // total.
-                    var ac_item = ((acrescimo_item) * (i.ValorTotal / item.ValorAcumulado)).TruncateDigits(2);
+                    var ac_item = item.ValorAcumulado == 0 ? 0m : ((acrescimo_item) * (i.ValorTotal / item.ValorAcumulado)).TruncateDigits(2);
                     i.AcrescimoRateio += Math.Min(ac_item, i.ValorTotal);
 
-                    var ds_item = ((desconto_item) * (i.ValorTotal / item.ValorAcumulado)).TruncateDigits(2);
+                    var ds_item = item.ValorAcumulado == 0 ? 0m : ((desconto_item) * (i.ValorTotal / item.ValorAcumulado)).TruncateDigits(2);
                     // The discount is capped at the item total plus the surcharge already spread
                     // onto it, so an item's net value does not go below zero from this step.
                     i.DescontoRateio += Math.Min(ds_item, (i.ValorTotal + i.AcrescimoRateio));
