@@ -54,10 +54,10 @@ namespace EmissorEletronico.Business
                 {
                     // Fields are compared by their string form, so values that print the same
                     // count as equal. All nine must match for the note to count as repeated.
-                    if (nfReferenciada.ChaveAcesso.ToString() == nfReferenciados[i].ChaveAcesso.ToString()
+                    if (Convert.ToString(nfReferenciada.ChaveAcesso) == Convert.ToString(nfReferenciados[i].ChaveAcesso)
                       && nfReferenciada.DataEmissao.ToString() == nfReferenciados[i].DataEmissao.ToString()
-                      && nfReferenciada.EmissaoDescricao.ToString() == nfReferenciados[i].EmissaoDescricao.ToString()
-                      && nfReferenciada.Emitente.ToString() == nfReferenciados[i].Emitente.ToString()
+                      && Convert.ToString(nfReferenciada.EmissaoDescricao) == Convert.ToString(nfReferenciados[i].EmissaoDescricao)
+                      && Convert.ToString(nfReferenciada.Emitente) == Convert.ToString(nfReferenciados[i].Emitente)
                       && nfReferenciada.ModeloDescricao.ToString() == nfReferenciados[i].ModeloDescricao.ToString()
                       && nfReferenciada.Numero.ToString() == nfReferenciados[i].Numero.ToString()
                       && nfReferenciada.OperacaoDescricao.ToString() == nfReferenciados[i].OperacaoDescricao.ToString()
