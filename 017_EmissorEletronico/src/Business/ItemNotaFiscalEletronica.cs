@@ -52,7 +52,7 @@ namespace EmissorEletronico.Business
 
             foreach (ItemNotaFiscalEletronicaDTO itemNFe in itensNFe)
             {
-                erros.AddRange(Validar(itemNFe, DadosNF.Regime));
+                erros.AddRange(Validar(itemNFe, DadosNF == null ? (RegimeEnum?)null : DadosNF.Regime));
             }
 
             return erros;
@@ -70,7 +70,7 @@ namespace EmissorEletronico.Business
 
             erros.AddRange(Validar(itemNFe.Produto));
 
-            if (itemNFe.Produto.PrecoUnitario == 0)
+            if (itemNFe.Produto != null && itemNFe.Produto.PrecoUnitario == 0)
             {
                 erros.Add(new DetalheErroNFe
                 {
@@ -302,7 +302,7 @@ namespace EmissorEletronico.Business
             }
             else
             {
-                if (string.IsNullOrWhiteSpace(icms.CST.Codigo))
+                if (icms.CST == null || string.IsNullOrWhiteSpace(icms.CST.Codigo))
                 {
                     erros.Add(new DetalheErroNFe
                     {
@@ -311,6 +311,11 @@ namespace EmissorEletronico.Business
                         Tipo = TipoErroEnum.Erro,
                         Modulo = ModuloNFeEnum.Produto
                     });
+                }
+
+                if (icms.CST == null)
+                {
+                    return erros;
                 }
 
                 // Each CST flag works the same way: Bloqueado rejects any positive value, and
