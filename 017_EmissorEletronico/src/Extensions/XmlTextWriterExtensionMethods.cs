@@ -33,9 +33,12 @@ namespace EmissorEletronico.Extensions
                     value = value.GetStringNoAccents();
             }
 
-            // Text is escaped by hand before WriteElementString, which escapes again, so "&" is
-            // written as "&amp;amp;".
-            xml.WriteElementString(localName, substituirCaracteresReservados(value));
+            // Text is escaped by hand and written raw, so "&" is written as "&amp;".
+            string texto = substituirCaracteresReservados(value);
+            xml.WriteStartElement(localName);
+            if (!string.IsNullOrEmpty(texto))
+                xml.WriteRaw(texto);
+            xml.WriteEndElement();
         }
         
         /// <summary>
@@ -50,7 +53,7 @@ namespace EmissorEletronico.Extensions
         {
             // Truncation happens before accents are removed and text is escaped, so escaping can
             // make the written text longer than maxLength. For example, "a&b" with maxLength 3 is
-            // written as "a&amp;amp;b".
+            // written as "a&amp;b".
             if (!string.IsNullOrEmpty(value))
                 value = value.Substring(0, Math.Min(maxLength, value.Length));  //Se a length informada for maior que o  maxlength o maxlength pega e faz o truncamento
 
