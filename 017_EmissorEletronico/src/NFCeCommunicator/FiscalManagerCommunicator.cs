@@ -417,9 +417,9 @@ namespace EmissorEletronico.NFCeCommunicator
                 {
                     resultado = tratarRetornoServico(resultado, chaveAcesso);
                 }
-                // Throws if the return had no code, e.g. a .RET without nCodRetornoSefaz or a
-                // service answer with a null status.
-                resultado.Sucesso = CODIGOS_SUCESSO_SEFAZ.Contains(resultado.CodigoRetornoSefaz.Trim());
+                // A return with no code, e.g. a .RET without nCodRetornoSefaz or a service answer
+                // with a null status, is not a success.
+                resultado.Sucesso = !string.IsNullOrWhiteSpace(resultado.CodigoRetornoSefaz) && CODIGOS_SUCESSO_SEFAZ.Contains(resultado.CodigoRetornoSefaz.Trim());
             }
             else
             {
@@ -495,7 +495,13 @@ namespace EmissorEletronico.NFCeCommunicator
                 catch (IOException)
                 {
                     // Tratar aqui para que não tentar processar arquivos que estão em uso
-                    file.Delete();
+                    try
+                    {
+                        file.Delete();
+                    }
+                    catch (IOException)
+                    {
+                    }
                 }
             }
         }
@@ -609,14 +615,13 @@ namespace EmissorEletronico.NFCeCommunicator
 
         public void ConfigurarComunicaoFiscalManager()
         {
-            // The watcher always uses the default folder, even if DiretorioNFCE points somewhere
-            // else.
-            if (!Directory.Exists(DIRETORIO_NFCE_DEFAULT))
+            // The watcher uses the folder configured in DiretorioNFCE.
+            if (!Directory.Exists(DiretorioNFCE))
             {
-                Directory.CreateDirectory(DIRETORIO_NFCE_DEFAULT);
+                Directory.CreateDirectory(DiretorioNFCE);
             }
             m_RetornoFiscalManager = new ManualResetEvent(false);
-            m_WatcherNFCePath = new FileSystemWatcher(DIRETORIO_NFCE_DEFAULT, "*.RET");
+            m_WatcherNFCePath = new FileSystemWatcher(DiretorioNFCE, "*.RET");
             m_WatcherNFCePath.Created += NotificarCriacaoArquivoRET;
             // Renamed and Changed also wake the wait, so a .RET written in steps or renamed into
             // place is not missed.
@@ -638,7 +643,22 @@ namespace EmissorEletronico.NFCeCommunicator
 
         private void NotificarCriacaoArquivoRET(object sender, FileSystemEventArgs e)
         {
-            m_RetornoFiscalManager.Set();
+            // The wait is released only once the service has closed the return file.
+            while (File.Exists(e.FullPath))
+            {
+                try
+                {
+                    using (File.Open(e.FullPath, FileMode.Open, FileAccess.Read, FileShare.None))
+                    {
+                    }
+                    m_RetornoFiscalManager.Set();
+                    return;
+                }
+                catch (IOException)
+                {
+                    Thread.Sleep(100);
+                }
+            }
         }
 
         private bool VerificarRetornoNotaPeloServico(string chaveAcesso)
