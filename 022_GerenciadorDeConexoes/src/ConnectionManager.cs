@@ -158,7 +158,8 @@ namespace GerenciadorDeConexoes
 
             // The id comes from the first column of the first row of the result, not from the @Id
             // output value; a null or DBNull result converts to 0.
-            id = Convert.ToInt32(comando1.ExecuteScalar());
+            object resultado = comando1.ExecuteScalar();
+            id = Convert.IsDBNull(resultado) ? 0 : Convert.ToInt32(resultado);
 
             if (fecharConexao)
             {
