@@ -108,9 +108,10 @@ namespace RalreTix.DAL
             sb.AppendLine("     ,f.[Nome Funcionário] ");
             sb.AppendLine(" FROM [Controle Acesso] ca ");
             sb.AppendLine(" INNER JOIN [Funcionários] f ON ca.[Código Funcionário] = f.[Código Funcionário] ");
-            sb.AppendLine(" WHERE CONVERT(DATETIME, ca.[Data/Hora], 103) = CONVERT(DATETIME, GETDATE(), 103) ");
+            sb.AppendLine(" WHERE CONVERT(VARCHAR(10), ca.[Data/Hora], 103) = CONVERT(VARCHAR(10), GETDATE(), 103) ");
             sb.AppendLine(" GROUP BY ca.[Código Funcionário] ");
             sb.AppendLine("     ,f.[Nome Funcionário] ");
+            sb.AppendLine(" ORDER BY DataHora DESC ");
             var tabela = _conn.GetDataTable(sb.ToString());
 
             if (tabela.Rows.Count > 0)
@@ -169,12 +170,14 @@ namespace RalreTix.DAL
 
                 queryDeleteMovimentacao.AppendFormat("DELETE [Movimentação] WHERE [Nº Cupom Balcão] = {0} AND [Nome Balcão Pendente] = 'CLIENTE TOPAY'", Converters.C_numCampo(pedido.ToString(), false));
 
-                _conn.ExecutaComando(queryDeleteMovimentacao.ToString());
+                if (!_conn.ExecutaComando(queryDeleteMovimentacao.ToString()))
+                    throw new Exception("Falha ao cancelar venda.");
                 queryDeleteMovimentacao.Clear();
 
                 queryDeleteMovimentacao.AppendFormat("DELETE [ToPayIntegracao] WHERE [Pedido] = {0}", Converters.C_strCampo(pedido.ToString(), false, 1, false));
 
-                _conn.ExecutaComando(queryDeleteMovimentacao.ToString());
+                if (!_conn.ExecutaComando(queryDeleteMovimentacao.ToString()))
+                    throw new Exception("Falha ao cancelar venda.");
 
                 escopo.Complete();
             }
