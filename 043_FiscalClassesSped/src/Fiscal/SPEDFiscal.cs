@@ -137,8 +137,8 @@ namespace Fiscal
 
                 sb_saida.Append(montarObjeto.MontarRegistro9999());
 
-                // Writing with ASCII turns accented characters into "?".
-                File.WriteAllText(pathAndFileName, sb_saida.ToString(), Encoding.ASCII);
+                // Writing with ISO-8859-1 keeps accented characters.
+                File.WriteAllText(pathAndFileName, sb_saida.ToString(), Encoding.GetEncoding("ISO-8859-1"));
 
             }
             catch (Exception ex)
