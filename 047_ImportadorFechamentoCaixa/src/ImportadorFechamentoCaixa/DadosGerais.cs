@@ -248,8 +248,8 @@ namespace ImportadorFechamentoCaixa
             {
                 if (string.IsNullOrEmpty(configuracaoFTP.Site) && string.IsNullOrEmpty(configuracaoFTP.Usuario) && string.IsNullOrEmpty(configuracaoFTP.Senha))
                 {
-                    // When the database query fails, the catch below swallows the error and leaves
-                    // site, user and password empty.
+                    // When the database query fails, the catch below passes the error on to the
+                    // caller, so no incomplete configuration is cached.
                     DataSet ds = ComCls.RetornaDataSet(Config.ConexaoDadosLocal, "Execute [FTP_Filtrar]", false, true);
                     // Indexes row 0 without checking it exists, so it may only be called after the
                     // row-count check below. DBNull becomes an empty string.
@@ -280,7 +280,8 @@ namespace ImportadorFechamentoCaixa
                 }
             }
             catch (Exception)
-            {                
+            {
+                throw;
             }
 
             return configuracaoFTP;
