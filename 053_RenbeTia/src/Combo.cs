@@ -208,7 +208,7 @@ namespace RenbeTia {
                                             rowLista["ControleCombo"] = 0;
                                             rowLista["ComboJaAdicionado"] = false;
                                             rowLista["Preco"] = Convert.ToDecimal(item.SubItems[ColunasLista.Col_Preco].Text);
-                                            rowLista["Quantidade"] = Convert.ToDecimal(item.SubItems[ColunasLista.Col_Qtde].Text);
+                                            rowLista["Quantidade"] = 1m;
                                             rowLista["Subgrupo"] = item.SubItems[ColunasLista.Col_Subgrupo].Text;
                                             rowLista["CodigoSubgrupo"] = 0;
                                             rowLista["CodigoCombo"] = Convert.ToInt32(item.SubItems[ColunasLista.Col_CodigoCombo].Text);
