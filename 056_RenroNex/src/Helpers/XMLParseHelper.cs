@@ -140,7 +140,7 @@ namespace RenroNex.Helpers
             }
 
             T retorno = new T();
-            retorno = converterNodeSafe(retorno, doc.ChildNodes[0]);
+            retorno = converterNodeSafe(retorno, doc.DocumentElement);
             return retorno;
         }
 
@@ -238,7 +238,6 @@ namespace RenroNex.Helpers
                 // one item.
                 var lista = info.GetValue(obj, null) ?? Activator.CreateInstance(info.PropertyType);
                 var tipoItem = info.PropertyType.GetEnumerableType();
-                var obj2 = Activator.CreateInstance(tipoItem);
 
                 if (node.HasChildNodes)
                 {
@@ -282,7 +281,7 @@ namespace RenroNex.Helpers
             }
             else if (tipo == typeof(System.Boolean))
             {
-                valueTemporario = node.InnerText.ToIntNullable();
+                valueTemporario = (object)node.InnerText.ToIntNullable() ?? node.InnerText;
             }
             else if (tipo == typeof(System.TimeSpan))
             {
@@ -304,11 +303,11 @@ namespace RenroNex.Helpers
             }
             else if (tipo == typeof(System.DateTime))
             {
-                // ParseExact needs the whole text to fit the format, so extra text after the
-                // matched part, such as a zone offset, throws FormatException.
+                // The full date-time form is read with the XML date rules, so fractional seconds
+                // and a zone offset are accepted.
                 if (System.Text.RegularExpressions.Regex.IsMatch(node.InnerText.ToString(), @"\d{4}-\d{2}-\d{2}T\d{2}:\d{2}:\d{2}"))
                 {
-                    valueTemporario = (DateTime.ParseExact(node.InnerText.ToString(), "yyyy-MM-ddTHH:mm:ss", System.Threading.Thread.CurrentThread.CurrentCulture));
+                    valueTemporario = (XmlConvert.ToDateTime(node.InnerText.ToString(), XmlDateTimeSerializationMode.RoundtripKind));
                 }
                 else if (System.Text.RegularExpressions.Regex.IsMatch(node.InnerText.ToString(), @"\d{4}-\d{2}-\d{2}"))
                 {
@@ -326,7 +325,10 @@ namespace RenroNex.Helpers
                 xmlDoc.PreserveWhitespace = true;
                 // The document is built from the node's first child element, not from the node
                 // itself.
-                xmlDoc.LoadXml(node.FirstChild.OuterXml);
+                if (node.FirstChild != null)
+                {
+                    xmlDoc.LoadXml(node.FirstChild.OuterXml);
+                }
                 valueTemporario = xmlDoc;
             }
             else
