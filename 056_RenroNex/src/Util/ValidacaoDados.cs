@@ -151,9 +151,8 @@ namespace RenroNex.Util
         /// <param name="placa">Placa do veículo</param>
         public static bool ValidarPlacaVeiculo(string placa)
         {
-            // The pattern has no anchors, so it accepts any text that contains three word
-            // characters (letters, digits or '_') followed by four digits.
-            Regex reg = new Regex(@"\w{3}\d{4}");
+            // The whole text must be three letters followed by four digits.
+            Regex reg = new Regex(@"^[A-Za-z]{3}\d{4}$");
 
             return reg.IsMatch(placa);
         }
