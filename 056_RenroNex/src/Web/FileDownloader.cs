@@ -201,7 +201,14 @@ namespace RenroNex.Web
         {
             // The response is opened before any task starts, so request errors reach DownloadError
             // on the caller's thread. Write errors in async mode are raised on the task's thread.
-            Action action = () => saveBuffer(response.GetResponseStream(), configuracao);
+            Action action = () =>
+            {
+                using (response)
+                using (var responseStream = response.GetResponseStream())
+                {
+                    saveBuffer(responseStream, configuracao);
+                }
+            };
 
             if (async)
             {
@@ -241,16 +248,17 @@ namespace RenroNex.Web
         private WebResponse ftpRequest(string sourceURL, string userName, string password)
         {
             var ftpWebRequest = (FtpWebRequest)WebRequest.Create(sourceURL);
-            ftpWebRequest.ContentOffset = (int)this.progressInfo.TotalBaixado;
+            ftpWebRequest.ContentOffset = this.progressInfo.TotalBaixado;
             ftpWebRequest.Credentials = new NetworkCredential(userName, password);
             // The SIZE request gives the full file size. RETR then starts at the saved offset.
             ftpWebRequest.Method = "SIZE";
 
             var response = ftpWebRequest.GetResponse();
             this.progressInfo.TamanhoTotalArquivo = response.ContentLength;
+            response.Close();
 
             ftpWebRequest = (FtpWebRequest)WebRequest.Create(sourceURL);
-            ftpWebRequest.ContentOffset = (int)this.progressInfo.TotalBaixado;
+            ftpWebRequest.ContentOffset = this.progressInfo.TotalBaixado;
             ftpWebRequest.Credentials = new NetworkCredential(userName, password);
             ftpWebRequest.Method = "RETR";
 
@@ -260,9 +268,15 @@ namespace RenroNex.Web
         private WebResponse httpRequest(string sourceURL)
         {
             var httpWebRequest = (HttpWebRequest)WebRequest.Create(sourceURL);
-            httpWebRequest.AddRange((int)this.progressInfo.TotalBaixado);
+            httpWebRequest.AddRange(this.progressInfo.TotalBaixado);
 
             var response = httpWebRequest.GetResponse();
+
+            if (this.progressInfo.TotalBaixado > 0 && ((HttpWebResponse)response).StatusCode != HttpStatusCode.PartialContent)
+            {
+                File.Delete(this.downloadConfiguracao.CaminhoArquivoTemporario);
+                this.progressInfo.TotalBaixado = 0;
+            }
 
             // A ranged response reports only the remaining bytes, so the bytes already saved are
             // added to give the full size.
@@ -373,6 +387,7 @@ namespace RenroNex.Web
             ftpWebRequest.Credentials = new NetworkCredential(userName, password);
             ftpWebRequest.Method = "DELE";
             var response = (FtpWebResponse)ftpWebRequest.GetResponse();
+            response.Close();
         }
     }
 }
