@@ -128,7 +128,7 @@ namespace ElroTor.Helper
             SizeF tamanhoCelula = graphics.MeasureString(maiorTexto, fonte);
             int largura = tamanhoCelula.ToSize().Width;
 
-            tamanhoCelula = graphics.MeasureString(texto, fonte);
+            tamanhoCelula = graphics.MeasureString(texto, fonte, 200);
             int altura = tamanhoCelula.ToSize().Height;
 
             img.Dispose();
