@@ -95,6 +95,7 @@ namespace ElroTor.MiniImpressora.Implementacao
             try
             {
                 int retorno = 0;
+                this.IniciarImpressora();
                 // On the 2500 TH the code is printed as two CODE128 rows. The first row holds the
                 // first 22 characters and the second row holds the rest. For example, a
                 // 44-character key gives two rows of 22. A code shorter than 22 characters throws
@@ -154,6 +155,7 @@ namespace ElroTor.MiniImpressora.Implementacao
                 int codeType = 0;
                 int QRCodeVersion = 10;
                 int encodingModes = 1;
+                this.IniciarImpressora();
                 retorno = BematechNaoFiscal.ComandoTX(this._impressora.Formatacao.Centralizado, this._impressora.Formatacao.Centralizado.Length);
                 retorno = BematechNaoFiscal.ImprimeCodigoQRCODE(errorCorrectionLevel, moduleSize, codeType, QRCodeVersion, encodingModes, qrCode);
                 this.TratarRetorno(retorno, "Não foi possível imprimir QR Code na impressora " + this._impressora.ModeloImpressora + ".");
