@@ -37,9 +37,17 @@ namespace ElroTor.MiniImpressora.Implementacao
             if (File.Exists(arquivoQrCode))
             {
                 int retorno = 0;
-                // This bypasses the buffer, so the image prints before any text that is still
-                // queued. Its return value is not checked.
+                // This bypasses the buffer, so any text that is still queued is sent first and the
+                // image prints after it.
+                if (this._textoImpressao.Length > 0)
+                {
+                    this.IniciarImpressora();
+                    retorno = DarumaNaoFiscal.iImprimirTexto_DUAL_DarumaFramework(this._textoImpressao.ToString(), 0);
+                    this._textoImpressao.Clear();
+                    this.TratarRetorno(retorno, "Não foi possível realizar a impressão do extrato. ");
+                }
                 retorno = DarumaNaoFiscal.iImprimirTexto_DUAL_DarumaFramework("<ibmp>" + arquivoQrCode + "</ibmp>", 0);
+                this.TratarRetorno(retorno, "Não foi possível imprimir o QR Code. ");
                 File.Delete(arquivoQrCode);
             }
         }
@@ -87,6 +95,7 @@ namespace ElroTor.MiniImpressora.Implementacao
             this.IniciarImpressora();
             int retorno = 0;
             retorno = DarumaNaoFiscal.iImprimirTexto_DUAL_DarumaFramework(this._textoImpressao.ToString(), 0);
+            this._textoImpressao.Clear();
             this.TratarRetorno(retorno, "Não foi possível realizar a impressão do extrato. ");
         }
 
