@@ -166,8 +166,8 @@ namespace ElroTor
 
         /// <summary>
         /// This reply carries an extra alert or rejection code at index 2, pushing message and
-        /// SEFAZ fields one place later, so it reads index 5 while asking ValidarRetorno for 5
-        /// fields.
+        /// SEFAZ fields one place later; a reply of five fields, such as an error reply, has no
+        /// index 5 and leaves DescricaoMensagemSefaz empty.
         /// </summary>
         public RetornoAssociacaoAssinatura(string retorno)
         {
@@ -178,7 +178,7 @@ namespace ElroTor
             CodigoAlertaRejeicao = retornoValidado[2];
             DescricaoMensagem = retornoValidado[3];
             CodigoReferenciaSefaz = retornoValidado[4];
-            DescricaoMensagemSefaz = retornoValidado[5];
+            DescricaoMensagemSefaz = retornoValidado.Length > 5 ? retornoValidado[5] : null;
 
         }
     }
