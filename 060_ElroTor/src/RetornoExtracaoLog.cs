@@ -30,7 +30,7 @@ namespace ElroTor
                 DescricaoMensagem = campos[2];
                 CodigoReferenciaSefaz = campos[3];
                 DescricaoMensagemSefaz = campos[4];
-                ArquivoRegistroOperacaoSat = campos[5];
+                ArquivoRegistroOperacaoSat = campos.Length > 5 ? campos[5] : null;
             }
         }
     }
