@@ -48,8 +48,8 @@ namespace ElroTor
 
         public RetornoTesteEnvioDadosVenda(string retorno)
         {
-            // No length check is made before reading index 8, so a reply with fewer than nine
-            // fields throws IndexOutOfRangeException.
+            // Indexes 5-8 are read only when the reply carries all nine fields; a rejected
+            // reply holds just the five header fields.
             var campos = SatExceptionHelper.ValidarRetorno(retorno, 5);
 
             NumeroSessao = campos[0];
@@ -57,10 +57,13 @@ namespace ElroTor
             DescricaoMensagem = campos[2];
             CodigoReferenciaSefaz = campos[3];
             DescricaoMensagemSefaz = campos[4];
-            ArquivoSatAssinado = campos[5];
-            DataHoraEmissao = campos[6];
-            NumeroCupomFiscal = campos[7];
-            Chave = campos[8];
+            if (campos.Length > 8)
+            {
+                ArquivoSatAssinado = campos[5];
+                DataHoraEmissao = campos[6];
+                NumeroCupomFiscal = campos[7];
+                Chave = campos[8];
+            }
         }
     }
 }
