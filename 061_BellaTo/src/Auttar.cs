@@ -424,12 +424,16 @@ namespace BellaTo
                 retornoTransacao.ComprovanteEstabelecimento = comprovanteEstabelecimento;
                 retornoTransacao.ComprovanteResumido = comprovanteResumido;
 
-                // The brand lookup uses FirstOrDefault and then reads from the result directly, so
-                // a code missing from BandeirasCartao throws NullReferenceException.
+                // The brand lookup uses FirstOrDefault, so a code missing from BandeirasCartao
+                // leaves the brand fields unset.
                 if (!string.IsNullOrEmpty(codigoBandeiraCartao))
                 {
-                    retornoTransacao.DescricaoBandeiraCartao = BandeirasCartao.Where(a => a.COD_AUTRZ == codigoBandeiraCartao).FirstOrDefault().Descricao;
-                    retornoTransacao.CodigoBandeiraCartao = BandeirasCartao.Where(a => a.COD_AUTRZ == codigoBandeiraCartao).FirstOrDefault().CodigoBandeira;
+                    var bandeiraCartao = BandeirasCartao.Where(a => a.COD_AUTRZ == codigoBandeiraCartao).FirstOrDefault();
+                    if (bandeiraCartao != null)
+                    {
+                        retornoTransacao.DescricaoBandeiraCartao = bandeiraCartao.Descricao;
+                        retornoTransacao.CodigoBandeiraCartao = bandeiraCartao.CodigoBandeira;
+                    }
                 }
                 
                 retornoTransacao.NsuHost = nsuHost;
