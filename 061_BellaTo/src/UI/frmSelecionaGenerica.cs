@@ -191,9 +191,10 @@ namespace BellaTo.UI
         /// </summary>
         private void RetornaSelecao()
         {
-            // Reads the key from the focused item, not the selected one. Selection set in code
-            // does not move focus, so with no focused item FocusedItem is null and this throws.
-            _tef.RetornoTelaOpcoes = lstFormaPagamento.Items[lstFormaPagamento.FocusedItem.Index].Name;
+            // Reads the key from the focused item, or from the selected one when no item has focus,
+            // because selection set in code does not move focus.
+            ListViewItem itemEscolhido = lstFormaPagamento.FocusedItem ?? lstFormaPagamento.SelectedItems[0];
+            _tef.RetornoTelaOpcoes = lstFormaPagamento.Items[itemEscolhido.Index].Name;
 
             this.DialogResult = DialogResult.OK;
             this.Close();
