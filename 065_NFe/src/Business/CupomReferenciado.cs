@@ -46,8 +46,8 @@ namespace NFe.Business
                 ////ICMS
                 if (listaItens[i].ICMS != null && (listaItens[i].ICMS.Aliquota.HasValue && listaItens[i].ICMS.Aliquota.Value > 0) )
                     listaItens[i].ICMS.BaseCalculo = listaItens[i].ValorTotal;
-                else {
-                    // This branch also runs when ICMS is null, where these assignments throw.
+                else if (listaItens[i].ICMS != null) {
+                    // This branch clears the ICMS data when no positive rate is set.
                     listaItens[i].ICMS.Aliquota = null;
                     listaItens[i].ICMS.BaseCalculo = null;
                     listaItens[i].ICMS.ReducaoBaseCalculo  = null;
