@@ -86,6 +86,8 @@ namespace NFe.Business
             // result stays unassigned only when an exception is rethrown, so the return always
             // sees a value.
             ValidacaoNFe result;
+            string complementoOriginal = null;
+            var complementoCarimbado = false;
             try
             {
                 //Validar dependências do SEFAZ e parametrizações
@@ -116,7 +118,9 @@ namespace NFe.Business
                     }
 
                     //Carimbar hash MD5 e a informacao da Lei do OLHO_NO_IMPOSTO para controle em cada NFe
+                    complementoOriginal = notaDTO.InformacaoAdicional != null ? notaDTO.InformacaoAdicional.InformacoesComplementares : null;
                     notaDTO.InformacaoAdicional = this.carimbarMD5(notaDTO.InformacaoAdicional, textoOlhoNoImposto);
+                    complementoCarimbado = true;
 
                     //Verificar preenchimento de valores necessários e padrões que não foram fornecidos
                     this.preencheValoresPadrao(notaDTO);
@@ -148,6 +152,10 @@ namespace NFe.Business
                 // On any failure the stamp, the saved record and any stock move are undone. The
                 // original exception is then rethrown unchanged.
                 this.rollbackDados(notaDTO);
+                if (complementoCarimbado && notaDTO.InformacaoAdicional != null)
+                {
+                    notaDTO.InformacaoAdicional.InformacoesComplementares = complementoOriginal;
+                }
                 throw;
             }
 
