@@ -18,10 +18,10 @@ namespace NFe.Common
 			foreach (var property in clone.GetType().GetProperties())
 			{
 				var valorProperty = property.GetValue(this, null);
-				if (valorProperty != null && valorProperty is ICloneable)
+				if (property.CanWrite && valorProperty != null && valorProperty is ICloneable)
 				{
-					// Assumes every property has a setter; a get-only cloneable property would
-					// throw here.
+					// Properties without a setter are skipped, so their values stay shared
+					// with the source.
 					property.SetValue(clone, ((ICloneable)valorProperty).Clone(), null);
 				}
 			}
