@@ -175,7 +175,7 @@ namespace NFe.Extensions
         {
             if (str == null)
                 return null;
-            return str.Trim().Replace("<", "&lt;").Replace(">", "&gt;").Replace("&", "&amp;").Replace("\"", "&quot;").Replace("'", "&#39;");
+            return str.Trim();
         }
     }
 
