@@ -88,11 +88,10 @@ namespace NFe.UserControls
 					cboPresencaComprador.SelectedValue = m_DadosNfe.IndicadorPresencial;
 					cboConsumidorFinal.SelectedValue = m_DadosNfe.IndicadorOperacaoCosumidorFinal;
 
-                    // The emission combo is only overwritten when a referenced invoice exists; the
-                    // other devolution fields are not filled from this setter at all.
+                    // The devolution fields are only overwritten when a referenced invoice exists.
                     if (m_DadosNfe.Devolucao != null)
                     {
-                        cboEmissaoNotaEntradaSaida.SelectedValue = m_DadosNfe.Devolucao.Emissao;
+                        carregarDevolucao(m_DadosNfe.Devolucao);
                     }
 
 					// The purpose is set after the devolution block, so both are applied in one
