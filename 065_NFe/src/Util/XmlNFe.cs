@@ -111,18 +111,24 @@ namespace NFe.Util
         private void gerarXML(string nomeArquivo, NotaFiscalEletronicaDTO nfe)
         {
             var xmlWriter = new XmlTextWriter(nomeArquivo, Encoding.UTF8);
-            xmlWriter.Formatting = Formatting.Indented;
+            try
+            {
+                xmlWriter.Formatting = Formatting.Indented;
 
-            xmlWriter.WriteStartDocument();
-            xmlWriter.WriteStartElement("NFe");
-            xmlWriter.WriteAttributeString("xmlns", XMLNS);
+                xmlWriter.WriteStartDocument();
+                xmlWriter.WriteStartElement("NFe");
+                xmlWriter.WriteAttributeString("xmlns", XMLNS);
 
-            gerarElemento(xmlWriter, nfe);
+                gerarElemento(xmlWriter, nfe);
 
-            xmlWriter.WriteEndElement();
+                xmlWriter.WriteEndElement();
 
-            xmlWriter.WriteEndDocument();
-            xmlWriter.Close();
+                xmlWriter.WriteEndDocument();
+            }
+            finally
+            {
+                xmlWriter.Close();
+            }
         }
 
         private XmlTextWriter gerarElemento(XmlTextWriter xml, NotaFiscalEletronicaDTO nfe)
