@@ -174,8 +174,9 @@ namespace NFe
         {
             InitializeComponent();
 
-            // Runs before Finalidade is assigned, so the item service in carregarDadosIniciais is
-            // built with the enum's default value, not the finalidade passed in.
+            Finalidade = finalidade;
+            // Runs after Finalidade is assigned, so the item service in carregarDadosIniciais is
+            // built with the finalidade passed in.
             carregarDadosIniciais();
             carregarComboCFOPs(tipoDocumento,finalidade);
             this.Configuracao = configuracao;
@@ -183,7 +184,6 @@ namespace NFe
             // Masks are applied after InitializeComponent so the designer's masks are overwritten
             // when the layout is "2.00".
             FormatarMascara200();
-            Finalidade = finalidade;
 
         }
         public frmInclusaoAlteracaoProduto(ItemNotaFiscalEletronicaDTO itemNFe, TipoDocumentoEnum tipoDocumento, ConfiguracaoDTO configuracao, FinalidadeEnum finalidade)
