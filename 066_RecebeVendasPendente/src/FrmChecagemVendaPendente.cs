@@ -148,6 +148,8 @@ namespace RecebeVendasPendente
                     if (AbrirFecharFita)
                     {
                         lblStatusNow.Text = "Encerrando recebimentos...";
+                        // Cleared first, so a closing that fails is not tried again in the catch.
+                        AbrirFecharFita = false;
                         _pagamentoContaPendenteBo.FecharCaixaBackground();
                     }
 
@@ -157,6 +159,8 @@ namespace RecebeVendasPendente
             catch (Exception e)
             {
                 lblStatusNow.Text = "Encerrando recebimentos...";
+                if (AbrirFecharFita)
+                    _pagamentoContaPendenteBo.FecharCaixaBackground();
                 _comCLS.FrmVenda = vendaTemp;
                 _comCLS.MontaMsgBox("Não foi possível realizar o Pagamento no sistema MisterchefNet. Erro: " + Environment.NewLine + e.Message,"2", Config.paf_nome);
             }
