@@ -293,7 +293,7 @@ namespace RecebeVendasPendente
                 // Single quotes in the serial are doubled, and a null serial becomes empty, before
                 // being placed in the SQL.
                 strSql += " SELECT COO = MAX(COO) FROM [CAIXA LOCAL] WHERE NUMEROSERIEECF= '" + (NumeroECF ?? "").Replace("'", "''") + "' AND LOJA = " + Loja.ToString() + "  )";
-                strSql += " AND LEN([TIPO PAGAMENTO])<25 ";
+                strSql += " AND NUMEROSERIEECF= '" + (NumeroECF ?? "").Replace("'", "''") + "' AND LOJA = " + Loja.ToString() + " AND LEN([TIPO PAGAMENTO])<25 ";
                 ClassesMisterChefNet.ClasseFuncoesGerais.InserirAtualizaRegistro(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, strSql, false);
 
             }
