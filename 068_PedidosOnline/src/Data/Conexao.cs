@@ -32,8 +32,8 @@ namespace PedidosOnline.Data
         }
 
         /// <summary>
-        /// The transaction must belong to cmd.Connection; the overload below still opens and closes
-        /// that connection itself.
+        /// The transaction must belong to cmd.Connection; the overload below leaves that already
+        /// open connection open.
         /// </summary>
         public void ExecutaComando(SqlCommand cmd, SqlTransaction transaction)
         {
@@ -44,13 +44,15 @@ namespace PedidosOnline.Data
 
         /// <summary>
         /// Runs a non-query and logs it only on success; a failing statement is rethrown unlogged,
-        /// and the connection is closed either way.
+        /// and a connection opened here is closed either way.
         /// </summary>
         public void ExecutaComando(SqlCommand cmd)
         {
+            bool abriuConexao = cmd.Connection.State == ConnectionState.Closed;
             try
             {
-                cmd.Connection.Open();
+                if (abriuConexao)
+                    cmd.Connection.Open();
 
                 // Timing starts after Open, so the logged time covers execution only, not
                 // connecting.
@@ -71,7 +73,8 @@ namespace PedidosOnline.Data
             }
             finally
             {
-                cmd.Connection.Close();
+                if (abriuConexao)
+                    cmd.Connection.Close();
             }
         }
 
