@@ -181,6 +181,7 @@ namespace PedidosOnline.Data
 
             using (var cmd = Conexao.GetInstance().CreateCommand())
             {
+                cmd.Transaction = m_Trans;
                 cmd.CommandType = System.Data.CommandType.StoredProcedure;
                 cmd.CommandText = "Vendas_Geral_Inserir_Produto";
                 cmd.Parameters.AdicionarParametro("@Mesa_1", itemLancamento.NumeroMesa);
