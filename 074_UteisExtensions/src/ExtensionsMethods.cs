@@ -333,22 +333,22 @@ namespace UteisExtensions
             // fraction.
             string valorRec = value.ToString();
             string[] arrValor = valorRec.Split(',');
-            // Always keeps two places and cuts without rounding, e.g. 12.349 gives "12,34", so
-            // 12.34, and 7 gives "7,00", so 7.
+            // Keeps numCasas places and cuts without rounding, e.g. 12.349 with 2 places gives
+            // "12,34", so 12.34, and 7 gives "7,00", so 7.
             if (arrValor.Length > 1)
             {
-                if (arrValor[1].Length == 1)
+                if (arrValor[1].Length < numCasas)
                 {
-                    valorRec = string.Format("{0},{1}0", arrValor[0], arrValor[1]);
+                    valorRec = string.Format("{0},{1}", arrValor[0], arrValor[1].PadRight(numCasas, '0'));
                 }
-                if (arrValor[1].Length >= 2)
+                if (arrValor[1].Length >= numCasas)
                 {
-                    valorRec = string.Format("{0},{1}", arrValor[0], arrValor[1].Substring(0, 2));
+                    valorRec = string.Format("{0},{1}", arrValor[0], arrValor[1].Substring(0, numCasas));
                 }
             }
             else
             {
-                valorRec = string.Format("{0},00", arrValor[0]);
+                valorRec = string.Format("{0},{1}", arrValor[0], new String('0', numCasas));
             }
             return UteisExtensions.ExtensionsMethods.ToDecimal(valorRec);
         }
