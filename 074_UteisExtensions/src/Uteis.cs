@@ -23,6 +23,8 @@ namespace UteisExtensions
             foreach (String linha in cod491)
             {
                 var primeiroIndex = linha.IndexOf("\"");
+                if (primeiroIndex < 0)
+                    continue;
 
                 linhas.Add(linha.Substring(primeiroIndex).Replace("\"", ""));
             }
