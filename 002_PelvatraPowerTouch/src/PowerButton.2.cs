@@ -313,9 +313,9 @@ namespace Pelvatra.PowerTouch
 			set
 			{
 				// The setter disposes the previous image before replacing it, so this control owns
-				// any image assigned to it. Assigning an image that is still used elsewhere, or
-				// assigning the same instance again, leaves a disposed image behind.
-				if (m_imgMouseInImage != null)
+				// any image assigned to it. Assigning an image that is still used elsewhere leaves a
+				// disposed image behind; assigning the same instance again keeps it.
+				if (m_imgMouseInImage != null && m_imgMouseInImage != value)
 				{
 					m_imgMouseInImage.Dispose();
 				}
@@ -386,7 +386,7 @@ namespace Pelvatra.PowerTouch
 			}
 			set
 			{
-				if (m_imgDisabledImage != null)
+				if (m_imgDisabledImage != null && m_imgDisabledImage != value)
 				{
 					m_imgDisabledImage.Dispose();
 				}
@@ -423,7 +423,7 @@ namespace Pelvatra.PowerTouch
 			}
 			set
 			{
-				if (m_imgDownImage != null)
+				if (m_imgDownImage != null && m_imgDownImage != value)
 				{
 					m_imgDownImage.Dispose();
 				}
@@ -457,7 +457,7 @@ namespace Pelvatra.PowerTouch
 			{
 				// The previous font is disposed before the new one is kept, so a Font shared with
 				// another control must not be assigned here.
-				if (m_fntMouseInFont != null)
+				if (m_fntMouseInFont != null && m_fntMouseInFont != value)
 				{
 					m_fntMouseInFont.Dispose();
 				}
@@ -492,7 +492,7 @@ namespace Pelvatra.PowerTouch
 			{
 				// The old disabled font is disposed here, on the same ownership rule as
 				// MouseInFont.
-				if (m_fntDisabledFont != null)
+				if (m_fntDisabledFont != null && m_fntDisabledFont != value)
 				{
 					m_fntDisabledFont.Dispose();
 				}
