@@ -208,7 +208,7 @@ namespace Pelvatra.PowerTouch
 			{
 				// The previous font is disposed before the new one is stored. A font shared with
 				// another control or object would be disposed under it as well.
-				if (m_fntMenuFont != null)
+				if (m_fntMenuFont != null && m_fntMenuFont != value)
 				{
 					m_fntMenuFont.Dispose();
 				}
