@@ -118,4 +118,21 @@ public class PowerButtonTests
             Assert.Equal(0, menus);
         }
     }
+
+    // A screen that sets a button's image again to the one it already shows: the button keeps
+    // the image and still paints it.
+    [Fact]
+    public void ImagemAtribuidaDeNovoContinuaDesenhada()
+    {
+        using (var f = new Form())
+        using (var imagem = new Bitmap(16, 16))
+        {
+            var botao = Mostra(f, new PowerButton { Text = "Pizza" });
+            botao.Image = imagem;
+            botao.Image = imagem;
+            using (var tela = new Bitmap(botao.Width, botao.Height))
+                botao.DrawToBitmap(tela, new Rectangle(0, 0, botao.Width, botao.Height));
+            Assert.Equal(16, botao.Image.Width);
+        }
+    }
 }
