@@ -106,6 +106,40 @@ namespace Classes.Tests
             Assert.True(DataBaseManager.VerificaAtualizacaoCardapio("9"));
         }
 
+        // After the backup the updater lists a table's columns inside its own transaction: the
+        // transaction stays usable and the row written in it is kept at commit.
+        [Fact]
+        public void ColunasLidasNaTransacaoNaoDesfazemATransacao()
+        {
+            int loja = 5000 + new Random().Next(4000);
+            bool backup = Parametros._backupCompleted;
+            Parametros._backupCompleted = true;
+            try
+            {
+                SqlConnection conexao = Conexao.OpenConnection();
+                SqlTransaction trans = conexao.BeginTransaction();
+                SqlCommand comando = new SqlCommand("INSERT INTO [Unidades] ([Código Loja], [descricao], [unidade]) VALUES (@loja, 'Quilo', 'KG')", conexao, trans);
+                comando.Parameters.AddWithValue("@loja", loja);
+                comando.ExecuteNonQuery();
+                Assert.Equal(3, DataBaseManager.RetornaColunasTabela("Unidades", false, trans).Count);
+                trans.Commit();
+                Assert.Single(DataBaseManager.RetornaDataSet("SELECT * FROM [Unidades] WHERE [Código Loja] = " + loja).Tables[0].Rows);
+            }
+            finally
+            {
+                Conexao.CloseConnection();
+                Parametros._backupCompleted = backup;
+                Ambiente.Sql("CLASSESLOJA", "DELETE FROM [Unidades] WHERE [Código Loja] = @p0", loja);
+            }
+        }
+
+        // A flag the central row leaves empty is copied as false, not as true.
+        [Fact]
+        public void FlagVaziaCopiadaComoFalsa()
+        {
+            Assert.Equal("0", Funcoes.FormatByType("BIT", ""));
+        }
+
         // J-003-3: support e-mailed after an update through the central service.
         // Behind the licence check: the licence it leaves in Parametros goes into the mail.
         [Fact]
