@@ -56,5 +56,28 @@ namespace Crypto.Tests
                 File.Delete(file);
             }
         }
+
+        // A writer holding only the public part of the certificate cannot read the keys of an
+        // existing file: it refuses to append rather than write lines no one can read back.
+        [Fact]
+        public void SemChavePrivadaNaoAcrescentaLinhasIlegiveis()
+        {
+            X509Certificate2 cert = TestCertificate.Make();
+            string file = Path.Combine(Path.GetTempPath(), Guid.NewGuid() + ".txt");
+            try
+            {
+                var writer = new CryptoStreamWriterHelper(cert);
+                writer.OpenFile(file, true);
+                writer.WriteLine("primeira linha");
+                writer.CloseFile();
+
+                var publico = new CryptoStreamWriterHelper(new X509Certificate2(cert.RawData));
+                Assert.Throws<CryptographicException>(() => publico.OpenFile(file, true));
+            }
+            finally
+            {
+                File.Delete(file);
+            }
+        }
     }
 }
