@@ -75,6 +75,26 @@ namespace BLL.Tests
             Ambiente.Consulta("DELETE FROM [G-ECF Realizados] WHERE [Nsu] = '9016'");
         }
 
+        // The card copies of a command's DLL TEF sales, read one sale after the other on the
+        // manager's data layer before each is printed.
+        [Fact]
+        public void J016_4_ViasDoCartaoDeCadaVendaDoComando()
+        {
+            Ambiente.Prepara();
+            string primeira = Guid.NewGuid().ToString(), segunda = Guid.NewGuid().ToString();
+            Ambiente.Consulta("INSERT INTO [PagamentoTefDll] ([GuidVenda], [ComprovanteCliente], [ComprovanteEstabelecimento]) VALUES ('" + primeira + "', 'CLIENTE 1', 'LOJA 1'), ('" + segunda + "', 'CLIENTE 2', 'LOJA 2')");
+            try
+            {
+                var dal = new GECF_DAL(new ClasseFuncoesGerais());
+                var vendas = new[] { new Venda { GuidVendaGravar = primeira }, new Venda { GuidVendaGravar = segunda } };
+                foreach (Venda venda in vendas) dal.GetViasCliente(venda);
+                Assert.Equal(new[] { "CLIENTE 1" }, vendas[0].ViasCliente);
+                Assert.Equal(new[] { "CLIENTE 2" }, vendas[1].ViasCliente);
+                Assert.Equal(new[] { "LOJA 2" }, vendas[1].ViasEstabelecimento);
+            }
+            finally { Ambiente.Consulta("DELETE FROM [PagamentoTefDll] WHERE [GuidVenda] IN ('" + primeira + "', '" + segunda + "')"); }
+        }
+
         [Fact]
         public void J016_3_ContadoresDaUltimaReducaoZ()
         {
