@@ -51,7 +51,7 @@ namespace EmissorEletronico.Business
             #region NCM
             // An empty or blank NCM passes here; only a filled NCM of the wrong length is flagged,
             // e.g. "1234567" (7 characters).
-            if(!String.IsNullOrWhiteSpace(produto.NCM) && produto.NCM.Length != 8)
+            if(produto != null && !String.IsNullOrWhiteSpace(produto.NCM) && produto.NCM.Length != 8)
             {
                 erro = new DetalheErroNFe();
                 erro.Campo = CamposNFeEnum.NCM;
@@ -75,7 +75,7 @@ namespace EmissorEletronico.Business
 
             DetalheErroNFe erro = null;
 
-            if (icms != null)
+            if (icms != null && icms.CST != null)
             {
                 #region CST 50/51
                 // Trim lets a padded code such as " 50" still match.
