@@ -14,6 +14,7 @@ using System.Xml;
 using EmissorEletronico.Business;
 using EmissorEletronico.Common;
 using EmissorEletronico.Common.Evento;
+using EmissorEletronico.Common.Tributos;
 using EmissorEletronico.Enum;
 using EmissorEletronico.NFCeCommunicator;
 using EmissorEletronico.NFeCommunicator;
@@ -348,6 +349,66 @@ namespace EmissorEletronico.Tests
             Assert.Equal(10.00m, nota.Itens.Sum(i => i.AcrescimoRateio));
             Assert.Equal(7.77m, nota.Itens.Sum(i => i.DescontoRateio));
             Assert.All(nota.Itens, i => Assert.True(i.AcrescimoRateio > 0 && i.DescontoRateio > 0));
+        }
+
+        // a free item taxed apart from the others takes no share of the surcharge and discount
+        [Fact]
+        public void RateioComGrupoDeItensSemValor()
+        {
+            NotaFiscalConsumidorEletronicaDTO nota = Nota("11144477735");
+            ItemNotaFiscalEletronicaDTO brinde = Item("4", 0m, 1);
+            brinde.Produto.Tributo = TributacaoEnum.Isento;
+            nota.Itens.Add(brinde);
+            nota.AcrescimoNota = 10.00m;
+            nota.DescontoNota = 7.77m;
+
+            new NotaFiscalConsumidorEletronica().RatearAcrescimoDesconto(nota);
+
+            Assert.Equal(10.00m, nota.Itens.Sum(i => i.AcrescimoRateio));
+            Assert.Equal(7.77m, nota.Itens.Sum(i => i.DescontoRateio));
+            Assert.Equal(0m, brinde.AcrescimoRateio + brinde.DescontoRateio);
+        }
+
+        // a company name with an ampersand is written in the XML as the name itself
+        [Fact]
+        public void XmlGuardaRazaoSocialComEComercial()
+        {
+            NotaFiscalConsumidorEletronicaDTO nota = Nota("11144477735");
+            nota.Emitente.RazaoSocial = "Bar & Restaurante Teste Ltda";
+            XmlDocument xml = Carregar(Gerador().GerarXML(nota));
+            var ns = new XmlNamespaceManager(xml.NameTable);
+            ns.AddNamespace("n", "http://www.portalfiscal.inf.br/nfe");
+
+            Assert.Equal("Bar & Restaurante Teste Ltda", xml.SelectSingleNode("//n:emit/n:xNome", ns).InnerText);
+        }
+
+        // a home-delivery recipient whose postal code has its eight digits without a dash is valid
+        [Fact]
+        public void ValidacaoAceitaCepDeOitoDigitosNaEntrega()
+        {
+            NotaFiscalConsumidorEletronicaDTO nota = Nota("11144477735");
+            nota.DadosNotaFiscalEletronica.IndicadorPresencial = IndicadorPresencialEnum.NFCeEmOperacaoComEntregaADomicilio;
+            nota.DestinatarioRemetente = new DestinatarioRemetenteCompletoDTO
+            {
+                CpfCnpj = "11144477735", RazaoSocial = "Cliente Teste", IndicadorInscricaoEstadualDestinatario = IndicadorInscricaoEstadualDestinatarioEnum.NaoContribuinte,
+                Endereco = new EnderecoDTO { Logradouro = "Rua B", Numero = 20, Bairro = "Centro", Municipio = "Rio de Janeiro", MunicipioNumeroIBGE = 3304557, UF = "RJ", UFNumeroIBGE = 33, CEP = "20040020", DDD = "21", Telefone = "22224444" }
+            };
+
+            Assert.DoesNotContain(new NotaFiscalConsumidorEletronica().Validar(nota).Erros, e => e.Modulo == ModuloNFeEnum.Destinatario);
+        }
+
+        // an item without product and one whose regular-regime ICMS has no CST are reported, not thrown
+        [Fact]
+        public void ValidacaoApontaItemSemProdutoEIcmsSemCst()
+        {
+            var semProduto = new ItemNotaFiscalEletronicaDTO { Quantidade = 1 };
+            ItemNotaFiscalEletronicaDTO semCst = Item("5", 4.00m, 1);
+            semCst.ICMS = new ICMSRegimeNormalDTO();
+
+            List<DetalheErroNFe> erros = new ItemNotaConsumidorEletronica().Validar(new List<ItemNotaFiscalEletronicaDTO> { semProduto, semCst }, (DadosNotaFiscalConsumidorEletronicaDTO)null);
+
+            Assert.Contains(erros, e => e.Campo == CamposNFeEnum.CodigoProduto);
+            Assert.Contains(erros, e => e.Campo == CamposNFeEnum.CST);
         }
     }
 }
