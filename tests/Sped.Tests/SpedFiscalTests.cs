@@ -4,6 +4,7 @@ using System.Diagnostics;
 using System.IO;
 using System.Linq;
 using System.Net.Sockets;
+using System.Text;
 using System.Text.RegularExpressions;
 using ClassesMisterChefNet;
 using Xunit;
@@ -58,6 +59,19 @@ namespace Sped.Tests
             Executar("SpedTestes", "INSERT INTO [Caixas em Uso] ([Data Caixa], [Numero Caixa], [Nome Caixa]) VALUES ('2014-03-31', 3, 'Frente')");
             var erro = Assert.Throws<Exception>(() => new Fiscal.SpedFiscal(Conexao, null, null, null).GerarEFD(arquivo, Inicio, Fim, 1, "A", filtros));
             Assert.Contains("3-Frente", erro.Message);
+        }
+
+        // accented names reach the file as written, in the ISO-8859-1 the EFD layout asks for
+        [Fact]
+        public void GerarEFD_GuardaOsAcentosDosNomes()
+        {
+            Executar("SpedTestes", "UPDATE [Lojas] SET [Razão Social] = 'Restaurante São João Ltda' WHERE [Código Loja] = 1");
+            string arquivo = Path.GetTempFileName();
+            new Fiscal.SpedFiscal(Conexao, null, null, null).GerarEFD(arquivo, Inicio, Fim, 1, "A", new ClasseSpedFiscalFiltros());
+
+            string[] linhas = File.ReadAllLines(arquivo, Encoding.GetEncoding("ISO-8859-1"));
+            File.Delete(arquivo);
+            Assert.StartsWith("|0000|008|0|01032014|31032014|Restaurante São João Ltda|", linhas[0]);
         }
 
         static string Raiz(string caminho)
