@@ -172,6 +172,30 @@ namespace NFe.Tests
             }
         }
 
+        // The same coupon referenced under a note type whose settings (TIPONF_CFOP) were never filled
+        // in: its item comes without the type's ICMS defaults, and still loads.
+        [Fact]
+        public void ReferenciarCupomFiscalDeTipoSemConfiguracao()
+        {
+            Ambiente.Consulta("DELETE FROM [ECF Item Log Local] WHERE [COO] = 93050; INSERT INTO [ECF Item Log Local] ([Nº Serie ECF], [Nº ECF], [Nº Loja], [COO], [Numero Item], [Código Item], [Nome Item], [Quantidade], [Valor Unitario], [Valor Liquido], [Data Movimento], [Cancelado]) " +
+                $"VALUES ('93050', 1, 1, 93050, 1, {Produto}, 'SUCO DE UVA 1L', 3, 12.5, 37.5, '2024-03-05', 'N'); DELETE FROM [TIPONF_CFOP] WHERE [ID_TIPO_NOTA] = {TipoNota + 1}");
+            NFe.Util.SessionMisterChef.CodigoLojaSelecionada = 1;
+            NFe.Util.SessionMisterChef.CarregarEmitentePadrao();
+            NFe.Util.SessionMisterChef.CarregarConfiguracaoTipoNota(TipoNota + 1);
+            try
+            {
+                var itens = new NFe.Business.CupomReferenciado().ObtemItensCompletoCupomReferenciado(new CupomReferenciadoDTO { NumeroCupom = 93050, DataEmissao = new DateTime(2024, 3, 5) });
+                var item = Assert.Single(itens);
+                Assert.Equal(Produto.ToString(), item.Produto.Codigo);
+                Assert.Equal(3m, item.Quantidade);
+                Assert.Null(item.ICMS);
+            }
+            finally
+            {
+                Ambiente.Consulta("DELETE FROM [ECF Item Log Local] WHERE [COO] = 93050");
+            }
+        }
+
         // a field of the screen, public or not
         static T Campo<T>(object dono, string nome) => (T)dono.GetType().GetField(nome, System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Public).GetValue(dono);
 
