@@ -155,5 +155,23 @@ namespace ElroTor.Tests
             Assert.Equal("07000", Cancelar(outra.Chave).CodigoRetorno);
             Assert.Throws<SatException>(() => Cancelar(outra.Chave));
         }
+
+        // A wrong activation code gets a reply of the five header fields only
+        [Fact]
+        public void J060_8_RespostaSoDeCabecalhoAoCodigoDeAtivacaoErrado()
+        {
+            var sat = new SatGenerico(AmbienteSat.Dll);
+
+            var associacao = sat.AssociarAssinatura(new AssociacaoAssinatura { CodigoAtivacao = "87654321", NumeroSessao = _configuracao.ObterNumeroSessao(AmbienteSat.Conexao),
+                CnpjDesenvolvedoraECliente = "1671611400017211222333000181", AssinaturaCnpj = "assinatura" });
+            var log = sat.ExtrairLogs(new ExtracaoLog { CodigoAtivacao = "87654321", NumeroSessao = _configuracao.ObterNumeroSessao(AmbienteSat.Conexao) });
+            var teste = sat.TesteFimAFim(new TesteEnvioDadosVenda { CodigoAtivacao = "87654321", NumeroSessao = _configuracao.ObterNumeroSessao(AmbienteSat.Conexao), DadosVendaXML = "" });
+
+            Assert.Equal("13001", associacao.CodigoRetorno);
+            Assert.Equal("15001", log.CodigoRetorno);
+            Assert.Null(log.ArquivoRegistroOperacaoSat);
+            Assert.Equal("09001", teste.CodigoRetorno);
+            Assert.Null(teste.Chave);
+        }
     }
 }
