@@ -140,6 +140,25 @@ namespace ElroTor.Tests
             Assert.Contains(venda.Chave.Substring(3) + "|" + venda.DataHoraEmissao + "|10.00|12345678909|" + venda.AssinaturaQRCode, impresso);
         }
 
+        // The QR code as an image goes straight to the Daruma, after the receipt text queued before it
+        [Fact]
+        public void J060_4_QrCodeEmImagemSaiDepoisDoTextoNaDaruma()
+        {
+            _configuracao.Impressora.ModeloImpressora = "DARUMA DR700";
+            _configuracao.Impressora.ImprimeQrCodeNativo = false;
+            var venda = _ambiente.Vender(_configuracao);
+            var cfe = Autorizado(venda);
+            int inicio = File.Exists("DarumaDual_COM7.txt") ? File.ReadAllBytes("DarumaDual_COM7.txt").Length : 0;
+
+            new CFe(_configuracao).GerarExtratoImpressao(cfe, false);
+
+            byte[] arquivo = File.ReadAllBytes("DarumaDual_COM7.txt");
+            string impresso = Encoding.UTF8.GetString(arquivo, inicio, arquivo.Length - inicio);
+            int total = impresso.IndexOf("TOTAL R$ 10,00");
+            Assert.True(total >= 0);
+            Assert.True(impresso.IndexOf("QRCode" + venda.Chave.Substring(3)) > total);
+        }
+
         [Fact]
         public void J060_7_RetornoDoSatComErroTrazAMensagemDaTabelaEFicaNoLog()
         {
