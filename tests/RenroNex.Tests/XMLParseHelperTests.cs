@@ -74,5 +74,18 @@ namespace RenroNex.Tests
             Assert.Null(XMLParseHelper.FindNodeByName(doc.DocumentElement, "retorno"));
             Assert.Null(XMLParseHelper.ConverterXMLBase64ParaObjectSafe<Pedido>(" "));
         }
+
+        // J-056-3: the safe read of a whole document, which begins with its XML declaration
+        [Fact]
+        public void LeituraSeguraDeDocumentoComDeclaracao()
+        {
+            string xml = "<?xml version=\"1.0\" encoding=\"utf-8\"?><Pedido id=\"9\"><cliente>Rui</cliente><Pago>true</Pago></Pedido>";
+
+            Pedido pedido = XMLParseHelper.ConverterXMLBase64ParaObjectSafe<Pedido>(Convert.ToBase64String(Encoding.UTF8.GetBytes(xml)));
+
+            Assert.Equal(9, pedido.Id);
+            Assert.Equal("Rui", pedido.Cliente);
+            Assert.True(pedido.Pago);
+        }
     }
 }
