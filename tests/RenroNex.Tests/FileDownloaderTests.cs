@@ -63,6 +63,27 @@ namespace RenroNex.Tests
             }
         }
 
+        // J-056-5: a server that ignores the range sends the whole file, which replaces the partial one
+        [Fact]
+        public void DownloadHttpSemRangeNaoEmendaNoArquivoParcial()
+        {
+            using (var servidor = new ServidorHttp(ctx =>
+            {
+                ctx.Response.ContentLength64 = _conteudo.Length;
+                ctx.Response.OutputStream.Write(_conteudo, 0, _conteudo.Length);
+            }))
+            {
+                File.WriteAllBytes(Path.Combine(_pasta, "setup.zip.download"), _conteudo.Take(1000).ToArray());
+                var downloader = new FileDownloader();
+                string concluido = null;
+                downloader.DownloadCompleted += f => concluido = f;
+
+                downloader.HttpDownload(servidor.Endereco + "pacote/setup.zip", _pasta);
+
+                Assert.Equal(_conteudo, File.ReadAllBytes(concluido));
+            }
+        }
+
         // J-056-5: an FTP download, the folder's list and a file deleted
         [Fact]
         public void FtpBaixaListaEApaga()
