@@ -519,7 +519,7 @@ namespace PedidosOnline.Data
 
             using (SqlCommand command = Conexao.GetInstance().CreateCommand(false))
             {
-                // This insert does not set command.Transaction.
+                command.Transaction = m_Trans;
                 command.CommandType = System.Data.CommandType.StoredProcedure;
                 command.CommandText = "Vendas_Geral_Inserir_Produto";
 
