@@ -80,9 +80,11 @@ namespace PedidosOnline.Data
 
         public DataSet RetornaDataSet(SqlCommand cmd)
         {
+            bool abriuConexao = cmd.Connection.State == ConnectionState.Closed;
             try
             {
-                cmd.Connection.Open();
+                if (abriuConexao)
+                    cmd.Connection.Open();
 
                 DateTime inicio = DateTime.Now;
 
@@ -108,15 +110,18 @@ namespace PedidosOnline.Data
             }
             finally
             {
-                cmd.Connection.Close();
+                if (abriuConexao)
+                    cmd.Connection.Close();
             }
         }        
 
         public object ExecuteScalar(SqlCommand cmd)
         {
+            bool abriuConexao = cmd.Connection.State == ConnectionState.Closed;
             try
             {
-                cmd.Connection.Open();
+                if (abriuConexao)
+                    cmd.Connection.Open();
 
                 DateTime inicio = DateTime.Now;
 
@@ -136,7 +141,8 @@ namespace PedidosOnline.Data
             }
             finally
             {
-                cmd.Connection.Close();
+                if (abriuConexao)
+                    cmd.Connection.Close();
             }
         }
 
