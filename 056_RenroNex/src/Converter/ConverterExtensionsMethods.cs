@@ -304,7 +304,7 @@ namespace RenroNex.Extensions
 
 
         /// <summary>
-        /// Always keeps two decimals whatever numCasas is, by cutting the text at the comma: 12,349
+        /// Keeps numCasas decimals, by cutting the text at the comma: with 2 places 12,349
         /// gives 12,34 and 5 gives 5,00.
         /// </summary>
         public static decimal Truncar(this decimal value, int numCasas)
@@ -316,15 +316,15 @@ namespace RenroNex.Extensions
 
             if (valores.Length > 1)
             {
-                if (valores[1].Length == 1)
-                    retorno = string.Format("{0},{1}0", valores[0], valores[1]);
+                if (valores[1].Length < numCasas)
+                    retorno = string.Format("{0},{1}", valores[0], valores[1].PadRight(numCasas, '0'));
 
-                if (valores[1].Length >= 2)
-                    retorno = string.Format("{0},{1}", valores[0], valores[1].Substring(0, 2));
+                if (valores[1].Length >= numCasas)
+                    retorno = string.Format("{0},{1}", valores[0], valores[1].Substring(0, numCasas));
             }
             else
             {
-                retorno = string.Format("{0},00", valores[0]);
+                retorno = string.Format("{0},{1}", valores[0], new String('0', numCasas));
             }
 
 
