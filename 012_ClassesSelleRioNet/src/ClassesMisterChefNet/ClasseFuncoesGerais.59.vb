@@ -303,7 +303,7 @@ Partial Public Class ClasseFuncoesGerais
 		For Each linha In linhasTexto
 			linha = VerificarLinha(arqTef, linha)
 
-			If linha.StartsWith(campo) Then
+			If linha.StartsWith(campo) AndAlso linha.Contains(Chr(34)) Then
 				Dim pos As Integer = linha.IndexOf(Chr(34))
 
 				' The text starts one character before the first double quote, so the quote must
@@ -329,7 +329,7 @@ Partial Public Class ClasseFuncoesGerais
 			linha = linhasTexto(pos)
 			linha = VerificarLinha(arqTef, linha)
 
-			If linha.StartsWith(campo) Then
+			If linha.StartsWith(campo) AndAlso linha.Contains(Chr(34)) Then
 				Dim pos1 As Integer = linha.IndexOf(Chr(34))
 
 				' Unlike GetTextoTef, the text is not trimmed, so the leading character before the
