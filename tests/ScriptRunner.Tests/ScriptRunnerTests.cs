@@ -67,6 +67,26 @@ namespace ScriptRunner.Tests
             }
         }
 
+        [Fact]
+        public void LinhaQueComecaPorGoNaoSeparaOLote()
+        {
+            Apaga("ScriptRunner Gorjeta");
+            string pasta = Path.Combine(Ambiente.Pasta, "ScriptsGorjeta");
+            Directory.CreateDirectory(pasta);
+            File.WriteAllText(Path.Combine(pasta, "gorjeta.sql"),
+                "CREATE TABLE [ScriptRunner Gorjeta] ([Código] int NOT NULL,\r\nGorjeta decimal(10, 2) NULL)\r\nGO\r\n");
+            try
+            {
+                new Runner { Silent = true, ShowProgressBar = true }.ExecuteFromDirectory("ScriptsGorjeta");
+
+                Assert.Equal(1, Ambiente.Consulta("SELECT COUNT(*) FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'ScriptRunner Gorjeta' AND COLUMN_NAME = 'Gorjeta'").Rows[0][0]);
+            }
+            finally
+            {
+                Apaga("ScriptRunner Gorjeta");
+            }
+        }
+
         // J-070-2 (`/R <dll>,<resource>`): the runner's resource job, given the assembly's absolute
         // path (from the command line no path form reaches it under Mono: a Unix path starts with
         // the switches' slash, and LoadFile refuses a Windows one as not rooted)
