@@ -41,6 +41,13 @@ namespace BLL.Tests
         }
 
         [Fact]
+        public void J074_3_LinhaDoComprovanteSemTextoNaoImpedeAsOutras()
+        {
+            string texto = "029-000 = \"VIA CLIENTE\"" + Environment.NewLine + "029-001 = " + Environment.NewLine + "029-002 = \"TOTAL\"";
+            Assert.Equal(new List<string> { "VIA CLIENTE", "TOTAL" }, Uteis.GetTextoTef("029", texto));
+        }
+
+        [Fact]
         public void J074_4_LogSqlNoLogDaBibliotecaPrincipal()
         {
             Ambiente.Prepara();
