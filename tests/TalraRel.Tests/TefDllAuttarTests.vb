@@ -85,4 +85,25 @@ Public Class TefDllAuttarTests
         Assert.Contains("VALOR R$ 11,50", CStr(pagamento.Rows(0)("ComprovanteCliente")))
     End Sub
 
+    ' A card the host approves whose network is not among the store's brands: the payment is still
+    ' stored with the host's NSU and confirmed at the host
+    <Fact>
+    Public Sub EntregaPagaNoCreditoAuttarDeRedeNaoCadastrada()
+        Ambiente.Consulta("DELETE FROM [BandeirasCartaoAuttar] WHERE [COD_AUTRZ] = '999'")
+        ComCLS.LerConfiguracoesTefDll(Config.ConexaoDados)
+        Dim antes = If(File.Exists(Transacoes), File.ReadAllLines(Transacoes).Length, 0)
+        Dim feito As Boolean
+        Dim textos = TefSitefTests.Conduz(Sub()
+                                              Using tela As New Form
+                                                  feito = FuncoesDados.ProcessarTefViaDll("5121", venda, 0D, 0D, 11.5D, tela, False, "")
+                                                  FuncoesDados.ConfirmarTransacaoTefViaDll(True, "01", "5121", tela)
+                                              End Using
+                                          End Sub, New Queue(Of String)({"2"}))
+        Assert.True(feito, String.Join(" / ", textos))
+        Dim transacao = Assert.Single(File.ReadAllLines(Transacoes).Skip(antes)).Split(";"c)
+        Assert.Equal("CONFIRMADA", transacao(8))
+        Dim pagamento = Ambiente.Consulta("SELECT [NsuHost] FROM [PagamentoTefDll] WHERE [GuidVenda] = '" & venda.ToString() & "'")
+        Assert.Equal(transacao(0), CStr(Assert.Single(pagamento.Rows.Cast(Of Data.DataRow)())("NsuHost")))
+    End Sub
+
 End Class
