@@ -64,12 +64,18 @@ namespace EmissorEletronico.Util
         private void gerarXML(string nomeArquivo, CancelamentoBNCDTO cancelamento)
         {
             var xml = new XmlTextWriter(nomeArquivo, Encoding.GetEncoding(1252));
-            xml.WriteStartDocument();
+            try
+            {
+                xml.WriteStartDocument();
 
-            gerarElemento(xml, cancelamento);
+                gerarElemento(xml, cancelamento);
 
-            xml.WriteEndDocument();
-            xml.Close();
+                xml.WriteEndDocument();
+            }
+            finally
+            {
+                xml.Close();
+            }
         }
 
         private XmlTextWriter gerarElemento(XmlTextWriter xml, CancelamentoBNCDTO cancelamento)

@@ -284,15 +284,21 @@ namespace EmissorEletronico.Util
         private void gerarXML(string nomeArquivo, EventoDTO evento)
         {
             var xml = new XmlTextWriter(nomeArquivo, UTF8_WITHOUT_BOM);
-            xml.WriteStartDocument();
+            try
+            {
+                xml.WriteStartDocument();
 
-            // Any other EventoDTO type gets an empty document with only the XML declaration.
-            if (evento is CancelamentoDTO) gerarElemento(xml, (CancelamentoDTO)evento);
+                // Any other EventoDTO type gets an empty document with only the XML declaration.
+                if (evento is CancelamentoDTO) gerarElemento(xml, (CancelamentoDTO)evento);
 
-            else if (evento is InutilizacaoDTO) gerarElemento(xml, (InutilizacaoDTO)evento);
+                else if (evento is InutilizacaoDTO) gerarElemento(xml, (InutilizacaoDTO)evento);
 
-            xml.WriteEndDocument();
-            xml.Close();
+                xml.WriteEndDocument();
+            }
+            finally
+            {
+                xml.Close();
+            }
         }
 
         private XmlTextWriter gerarElemento(XmlTextWriter xml, InutilizacaoDTO inutilizacao)
