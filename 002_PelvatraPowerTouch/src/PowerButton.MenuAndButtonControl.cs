@@ -127,8 +127,7 @@ namespace Pelvatra.PowerTouch
 		{
 			get
 			{
-				System.Drawing.Color temp_Return = m_crMenuBackColor;
-				return temp_Return;
+				return m_crMenuBackColor;
 			}
 			set
 			{
@@ -142,8 +141,7 @@ namespace Pelvatra.PowerTouch
 		{
 			get
 			{
-				System.Drawing.Color temp_Return = m_crMenuSidebarColor;
-				return temp_Return;
+				return m_crMenuSidebarColor;
 			}
 			set
 			{
@@ -157,8 +155,7 @@ namespace Pelvatra.PowerTouch
 		{
 			get
 			{
-				System.Drawing.Color temp_Return = m_crMenuSeparatorColor;
-				return temp_Return;
+				return m_crMenuSeparatorColor;
 			}
 			set
 			{
@@ -172,8 +169,7 @@ namespace Pelvatra.PowerTouch
 		{
 			get
 			{
-				System.Drawing.Color temp_Return = m_crMenuForeColor;
-				return temp_Return;
+				return m_crMenuForeColor;
 			}
 			set
 			{
@@ -187,8 +183,7 @@ namespace Pelvatra.PowerTouch
 		{
 			get
 			{
-				System.Drawing.Color temp_Return = m_crMenuSelectionBackColor;
-				return temp_Return;
+				return m_crMenuSelectionBackColor;
 			}
 			set
 			{
@@ -269,8 +264,7 @@ namespace Pelvatra.PowerTouch
 		{
 			get
 			{
-				System.Drawing.Color temp_Return = m_crMenuSelectionForeColor;
-				return temp_Return;
+				return m_crMenuSelectionForeColor;
 			}
 			set
 			{
