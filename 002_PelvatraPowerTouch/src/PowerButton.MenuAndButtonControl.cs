@@ -285,7 +285,7 @@ namespace Pelvatra.PowerTouch
 				// The parent and owner are re-set on every read, so a collection replaced or
 				// deserialized by the designer always points back at this button before items are
 				// added or edited.
-				m_miMenuItems.SetParentMenuItem((PowerButtonMenuItem)null);
+				m_miMenuItems.SetParentMenuItem(null);
 				m_miMenuItems.SetOwner(this);
 
 				return m_miMenuItems;
@@ -312,7 +312,7 @@ namespace Pelvatra.PowerTouch
 			set
 			{
 
-				if (((System.Object) value) == null)
+				if (value == null)
 				{
 					m_ilImageList = null;
 				}
@@ -647,12 +647,12 @@ namespace Pelvatra.PowerTouch
 
 							if (bLastState == false)
 							{
-								base.OnMouseEnter((System.EventArgs) null);
+								base.OnMouseEnter(null);
 
 								// A MouseEnter handler may dispose the button. Once that has
 								// happened, the own-class OnMouseEnter and the popup must not run.
 								if (m_bDisposed == true) return;
-								this.OnMouseEnter((System.EventArgs) null);
+								this.OnMouseEnter(null);
 							}
 							TrackPelvatraPopupMenu();
 						}
@@ -699,7 +699,6 @@ namespace Pelvatra.PowerTouch
 
 			// Only the first PowerButton found in control order with an open menu is returned,
 			// searching depth-first. Null means none is open.
-			var tempIsOpenedMenuOfTypePowerButton = default(PowerButton);
 			Control ctlControl = null;
 
 
@@ -709,11 +708,11 @@ namespace Pelvatra.PowerTouch
 			}
 
 			int i = 0;
-			if (0 < ((Control) ctlParent).Controls.Count)
+			if (0 < ctlParent.Controls.Count)
 			{
 				do
 				{
-					ctlControl = ((Control) ctlParent).Controls[i];
+					ctlControl = ctlParent.Controls[i];
 
 					// The check uses the exact type name, so subclasses of PowerButton are neither
 					// found nor recursed into.
@@ -737,10 +736,10 @@ namespace Pelvatra.PowerTouch
 						}
 					}
 					i++;
-				} while (!(i >= ((Control) ctlParent).Controls.Count));
+				} while (!(i >= ctlParent.Controls.Count));
 			}
 
-			return tempIsOpenedMenuOfTypePowerButton;
+			return null;
 		}
 
 
@@ -760,11 +759,11 @@ namespace Pelvatra.PowerTouch
 			int i = 0;
 			// pActiveForm must not be null. Unlike IsOpenedMenuOfTypePowerButton, this method does
 			// not check for null.
-			if (0 < ((Control) pActiveForm).Controls.Count)
+			if (0 < pActiveForm.Controls.Count)
 			{
 				do
 				{
-					ctlControl = ((Control) pActiveForm).Controls[i];
+					ctlControl = pActiveForm.Controls[i];
 					if (ctlControl != null)
 					{
 						// Any control with children is only searched inside and is never itself
@@ -786,7 +785,7 @@ namespace Pelvatra.PowerTouch
 						}
 					}
 					i++;
-				} while (!(i >= ((Control) pActiveForm).Controls.Count));
+				} while (!(i >= pActiveForm.Controls.Count));
 			}
 
 			return null;
