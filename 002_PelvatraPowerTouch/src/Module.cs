@@ -224,11 +224,11 @@ namespace Pelvatra.PowerTouch
             Rectangle all = SystemInformation.VirtualScreen;
             switch (nIndex)
             {
-                case 0: return Screen.PrimaryScreen.Bounds.Width;
-                case 1: return Screen.PrimaryScreen.Bounds.Height;
-                case 76: return all.Left;
-                case 78: return all.Width;
-                case 80: return Screen.AllScreens.Length;
+                case PowerButton.SM_CXSCREEN: return Screen.PrimaryScreen.Bounds.Width;
+                case PowerButton.SM_CYSCREEN: return Screen.PrimaryScreen.Bounds.Height;
+                case PowerButton.SM_XVIRTUALSCREEN: return all.Left;
+                case PowerButton.SM_CXVIRTUALSCREEN: return all.Width;
+                case PowerButton.SM_CMONITORS: return Screen.AllScreens.Length;
             }
             return 0;
         }
@@ -241,11 +241,11 @@ namespace Pelvatra.PowerTouch
             ContextMenu menu = owner != null ? owner.ShownMenu : null;
             if (menu == null) return 0;
             chosenCommand = 0;
-            if ((uFlags & 0x0008) != 0) x -= owner.CalculateMaxMenuWidth();
+            if ((uFlags & PowerButton.TPM_RIGHTALIGN) != 0) x -= owner.CalculateMaxMenuWidth();
             owner.SendMessage(0x211, IntPtr.Zero);
             menu.Show(owner, owner.PointToClient(new Point(x, y)));
             owner.SendMessage(0x212, IntPtr.Zero);
-            return (uFlags & 0x0100) != 0 ? chosenCommand : 1;
+            return (uFlags & PowerButton.TPM_RETURNCMD) != 0 ? chosenCommand : 1;
         }
 
         public static int PlaySoundW(ushort* pszSound, void* hmod, uint fdwSound) { return 0; }

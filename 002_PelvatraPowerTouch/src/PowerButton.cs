@@ -15,15 +15,15 @@ using System.Windows.Forms;
 [LicenseProvider(typeof(PowerButtonRegLicenseProvider))]
 public partial class PowerButton : System.Windows.Forms.Control, System.Windows.Forms.IButtonControl
 {
-	private const uint TPM_RIGHTALIGN = 0x0008;
+	internal const uint TPM_RIGHTALIGN = 0x0008;
 	private const uint TPM_VCENTERALIGN = 0x0010;
 	private const uint TPM_BOTTOMALIGN = 0x0020;
-	private const uint TPM_RETURNCMD = 0x0100;
-	private const int SM_CXSCREEN = 0;
-	private const int SM_CYSCREEN = 1;
-	private const int SM_XVIRTUALSCREEN = 76;
-	private const int SM_CXVIRTUALSCREEN = 78;
-	private const int SM_CMONITORS = 80;
+	internal const uint TPM_RETURNCMD = 0x0100;
+	internal const int SM_CXSCREEN = 0;
+	internal const int SM_CYSCREEN = 1;
+	internal const int SM_XVIRTUALSCREEN = 76;
+	internal const int SM_CXVIRTUALSCREEN = 78;
+	internal const int SM_CMONITORS = 80;
 	private PowerButtonEnum.ButtonToggledEventHandler _pdButtonToggled;
 	private PowerButtonEnum.WhileMouseDownEventHandler _pdWhileMouseDown;
 	private PowerButtonEnum.MenuButtonPressedHandler _pdMenuButtonPressed;
