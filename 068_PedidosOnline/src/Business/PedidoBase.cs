@@ -36,7 +36,7 @@ namespace PedidosOnline.Business
         /// exactly 1. The split-item check requires the parts to sum to exactly 1, e.g. 0.5 + 0.5
         /// or 4 × 0.25.
         /// </summary>
-        private readonly decimal[] FRACOES_PERMITIDAS = new decimal[] { (decimal)0.25, (decimal)0.333, (decimal)0.334, (decimal)0.5 };
+        private readonly decimal[] FRACOES_PERMITIDAS = new decimal[] { 0.25m, 0.333m, 0.334m, 0.5m };
 
         public PedidoBase(ClasseFuncoesGerais ComCLS)
         {
