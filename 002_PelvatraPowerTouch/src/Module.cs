@@ -26,8 +26,8 @@ namespace Pelvatra.PowerTouch
 
     namespace ATL
     {
-        // CString: a pointer to its characters, ended by a zero.
-        public unsafe struct aa { public char* m_pszData; }
+        // A pointer to its characters, ended by a zero.
+        public unsafe struct CString { public char* m_pszData; }
     }
 
     // The gradient a state draws, as FillGradient is told it.
@@ -88,8 +88,7 @@ namespace Pelvatra.PowerTouch
         }
         public static int DeleteDC(HDC__* hDC) { return ReleaseDC(null, hDC); }
 
-        // CDC::FromHandle
-        public static CDC* qu(HDC__* hDC)
+        public static CDC* CdcFromHandle(HDC__* hDC)
         {
             DC dc = dcs[(IntPtr)hDC];
             if (dc.cdc == null)
@@ -99,9 +98,8 @@ namespace Pelvatra.PowerTouch
             }
             return dc.cdc;
         }
-        // CWnd::FromHandle
-        public static CWnd* qv(HWND__* hWnd) { return qv((int)hWnd); }
-        public static CWnd* qv(int hWnd)
+        public static CWnd* CWndFromHandle(HWND__* hWnd) { return CWndFromHandle((int)hWnd); }
+        public static CWnd* CWndFromHandle(int hWnd)
         {
             IntPtr p;
             if (!cwnds.TryGetValue(new IntPtr(hWnd), out p))
@@ -258,8 +256,7 @@ namespace Pelvatra.PowerTouch
             while (s[n] != 0) n++;
             return n;
         }
-        // CString::SetString
-        public static void nc(ATL.aa* str, ushort* psz, int nLength)
+        public static void SetString(ATL.CString* str, ushort* psz, int nLength)
         {
             char* old = str->m_pszData;
             char* data = (char*)Marshal.AllocHGlobal((nLength + 1) * 2);
@@ -268,14 +265,14 @@ namespace Pelvatra.PowerTouch
             str->m_pszData = data;
             if (old != null) Marshal.FreeHGlobal((IntPtr)old);
         }
-        internal static ATL.aa* NewString(string s)
+        internal static ATL.CString* NewString(string s)
         {
-            var str = (ATL.aa*)Marshal.AllocHGlobal(sizeof(ATL.aa));
+            var str = (ATL.CString*)Marshal.AllocHGlobal(sizeof(ATL.CString));
             str->m_pszData = null;
-            fixed (char* p = s) nc(str, (ushort*)p, s.Length);
+            fixed (char* p = s) SetString(str, (ushort*)p, s.Length);
             return str;
         }
-        internal static void FreeString(ATL.aa* str)
+        internal static void FreeString(ATL.CString* str)
         {
             if (str == null) return;
             Marshal.FreeHGlobal((IntPtr)str->m_pszData);

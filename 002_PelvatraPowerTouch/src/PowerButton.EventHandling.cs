@@ -262,8 +262,8 @@ namespace Pelvatra.PowerTouch
             IntPtr handle = this.Handle;
             // The device context from GetDC must be released on every path. Nothing in between
             // returns, so ReleaseDC at the end always runs.
-            CWnd* control = Module.qv(handle.ToInt32());
-            CDC* cdc = Module.qu(Module.GetDC(control->m_hWnd));
+            CWnd* control = Module.CWndFromHandle(handle.ToInt32());
+            CDC* cdc = Module.CdcFromHandle(Module.GetDC(control->m_hWnd));
             // XP-like and themed system looks draw focus into the face, so the whole button is
             // redrawn first. Transparent buttons skip this and only get the focus border.
             if (((m_nFlatStyle == PowerButtonEnum.asdFlatStyle.XPStyle) || (this.IsXPPopupApplicable() == true)) || ((m_nFlatStyle == PowerButtonEnum.asdFlatStyle.System) && (SystemIsStandard() == false)))
@@ -284,7 +284,7 @@ namespace Pelvatra.PowerTouch
         {
             this.Invalidate();
             IntPtr handle = this.Handle;
-            CWnd* control = Module.qv(handle.ToInt32());
+            CWnd* control = Module.CWndFromHandle(handle.ToInt32());
             // Losing focus ends any keyboard or mouse press in progress. Without this the button
             // could stay drawn as pressed after focus moves away.
             this.m_bMenuPressed = false;
@@ -300,7 +300,7 @@ namespace Pelvatra.PowerTouch
             }
             this.m_bMousePressed = false;
             this.m_bMouseButtonDown = false;
-            CDC* cdc = Module.qu(Module.GetDC(control->m_hWnd));
+            CDC* cdc = Module.CdcFromHandle(Module.GetDC(control->m_hWnd));
             // Passing 0 erases the focus border that OnGotFocus drew with 1.
             this.DrawFocusBorder(cdc, 0);
             this.DrawTheButton();
@@ -397,7 +397,7 @@ namespace Pelvatra.PowerTouch
             {
                 IntPtr tipHwnd;
                 IntPtr handle = this.Handle;
-                CWnd* tip = Module.qv(handle.ToInt32());
+                CWnd* tip = Module.CWndFromHandle(handle.ToInt32());
                 Rectangle ClientRect = ClientRectangle;
                 Point point = new Point(e.X, e.Y);
                 bool MouseIn = false;
@@ -430,7 +430,7 @@ namespace Pelvatra.PowerTouch
                     }
                     if (bCaptureChanged)
                     {
-                        Module.qv(Module.SetCapture(tip->m_hWnd));
+                        Module.CWndFromHandle(Module.SetCapture(tip->m_hWnd));
                     }
                 }
                 else if ((((m_bActive && this.m_bMouseButtonDown) && MouseIn) && !this.m_bMouseIn))
@@ -453,7 +453,7 @@ namespace Pelvatra.PowerTouch
                     }
                     if (flag2)
                     {
-                        Module.qv(Module.SetCapture(tip->m_hWnd));
+                        Module.CWndFromHandle(Module.SetCapture(tip->m_hWnd));
                     }
                 }
                 else if ((((m_bActive && !this.m_bMouseIn) && (!this.m_bMouseButtonDown && m_bIsMouseInSoundApplicable)) && MouseIn))
@@ -831,7 +831,7 @@ namespace Pelvatra.PowerTouch
                 // With no context menu the right press captures the mouse, and OnMouseUp releases
                 // it.
                 IntPtr hWnd = this.Handle;
-                CWnd* control2 = Module.qv(hWnd.ToInt32());
+                CWnd* control2 = Module.CWndFromHandle(hWnd.ToInt32());
                 Module.SetCapture(control2->m_hWnd);
                 base.OnMouseDown(e);
             }

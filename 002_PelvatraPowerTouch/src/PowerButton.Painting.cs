@@ -82,7 +82,7 @@ namespace Pelvatra.PowerTouch
 				{
 					m_tooltip.Dispose();
 				}
-				foreach (ATL.aa* s in new[] { m_strTextMargins, m_strImageMargins, m_strCornerStyle, m_strCornerRoundingLevel, m_strHyperlinkAddress, m_strClickSoundFile, m_strMouseInSoundFile })
+				foreach (ATL.CString* s in new[] { m_strTextMargins, m_strImageMargins, m_strCornerStyle, m_strCornerRoundingLevel, m_strHyperlinkAddress, m_strClickSoundFile, m_strMouseInSoundFile })
 				{
 					Module.FreeString(s);
 				}
@@ -113,7 +113,7 @@ namespace Pelvatra.PowerTouch
 			}
 		}
 
-		private unsafe void SetCString(ATL.aa* str, string value)
+		private unsafe void SetCString(ATL.CString* str, string value)
 		{
 			if (value == null)
 			{
@@ -121,12 +121,12 @@ namespace Pelvatra.PowerTouch
 			}
 			fixed (char* p = value)
 			{
-				Module.nc(str, (ushort*)p, value.Length);
+				Module.SetString(str, (ushort*)p, value.Length);
 			}
 		}
 
 		// The n-th of the values in "a;b;c;d" (0 when missing).
-		private unsafe int ParseIndexData(ATL.aa* str, short sIndex)
+		private unsafe int ParseIndexData(ATL.CString* str, short sIndex)
 		{
 			string[] parts = new string(str->m_pszData).Split(';');
 			int n;
@@ -481,7 +481,7 @@ namespace Pelvatra.PowerTouch
 		}
 
 		// The rectangle less the margins "left;top;right;bottom".
-		private unsafe Rectangle Deflate(Rectangle r, ATL.aa* margins)
+		private unsafe Rectangle Deflate(Rectangle r, ATL.CString* margins)
 		{
 			return Rectangle.FromLTRB(r.Left + ParseIndexData(margins, 0), r.Top + ParseIndexData(margins, 1), r.Right - ParseIndexData(margins, 2), r.Bottom - ParseIndexData(margins, 3));
 		}

@@ -229,15 +229,15 @@ namespace Pelvatra.PowerTouch
 			set
 			{
 				// The managed string is copied into unmanaged UTF-16 memory so its characters can
-				// be handed to Module.nc by pointer. That memory is freed again a few lines below.
+				// be handed to Module.SetString by pointer. That memory is freed again a few lines below.
 				ushort* ptr = (ushort*)Marshal.StringToHGlobalUni(value).ToPointer();
 				// A null pointer is treated as a zero-length string, so wcslen is never called on
 				// null. Example: "abc" gives a length of 3.
 				uint num = (uint)((ptr != null) ? Module.wcslen(ptr) : 0);
-				Module.nc((ATL.aa*)m_strHyperlinkAddress, ptr, (int)num);
+				Module.SetString((ATL.CString*)m_strHyperlinkAddress, ptr, (int)num);
 				IntPtr ptr2 = default(IntPtr);
 				ptr2 = new IntPtr(ptr);
-				// The unmanaged copy is released only after Module.nc has used it. Freeing it
+				// The unmanaged copy is released only after Module.SetString has used it. Freeing it
 				// earlier would hand a freed pointer to the copy.
 				Marshal.FreeHGlobal(ptr2);
 				// The redraw happens only when the address is actually on screen, that is, in
@@ -755,12 +755,12 @@ namespace Pelvatra.PowerTouch
 			}
 			set
 			{
-				// The text is copied into unmanaged memory, stored via Module.nc, and then freed.
+				// The text is copied into unmanaged memory, stored via Module.SetString, and then freed.
 				// The string is stored as given, for example "6;6;6;6", without parsing or
 				// validation.
 				ushort* ptr = (ushort*)Marshal.StringToHGlobalUni(value).ToPointer();
 				uint num = (uint)((ptr != null) ? Module.wcslen(ptr) : 0);
-				Module.nc((ATL.aa*)m_strTextMargins, ptr, (int)num);
+				Module.SetString((ATL.CString*)m_strTextMargins, ptr, (int)num);
 				IntPtr ptr2 = default(IntPtr);
 				ptr2 = new IntPtr(ptr);
 				Marshal.FreeHGlobal(ptr2);
@@ -786,7 +786,7 @@ namespace Pelvatra.PowerTouch
 			{
 				ushort* ptr = (ushort*)Marshal.StringToHGlobalUni(value).ToPointer();
 				uint num = (uint)((ptr != null) ? Module.wcslen(ptr) : 0);
-				Module.nc((ATL.aa*)m_strImageMargins, ptr, (int)num);
+				Module.SetString((ATL.CString*)m_strImageMargins, ptr, (int)num);
 				// The button repaints only when some image is visible in the current state. The
 				// pressed check looks at the mouse only, not at the toggle state.
 				if (m_imgUpImage != null || (m_bMouseIn && m_imgMouseInImage != null) || (m_bMousePressed && m_imgDownImage != null) || (!base.Enabled && m_imgDisabledImage != null))
@@ -794,7 +794,7 @@ namespace Pelvatra.PowerTouch
 					DrawTheButton();
 				}
 				// The buffer is freed after the optional redraw instead of straight after the
-				// copy. It must stay alive until Module.nc has finished with it.
+				// copy. It must stay alive until Module.SetString has finished with it.
 				IntPtr ptr2 = default(IntPtr);
 				ptr2 = new IntPtr(ptr);
 				Marshal.FreeHGlobal(ptr2);
