@@ -1,4 +1,4 @@
--- Delivery and cashier (054 jobs J-054-77..95): the procedures their screens call that the schema lacked
+-- Delivery and cashier: the procedures their screens call that the schema lacked
 -- the register's local tables its closing stamps with the closing number (the local copies of their central tables)
 CREATE TABLE [Produto Composições] (
 [Nº Fechamento] int NULL,

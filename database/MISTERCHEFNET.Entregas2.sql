@@ -1,4 +1,4 @@
--- Delivery and cashier procedures of 054 (J-054-77..95) that the first commit's callers name
+-- Delivery and cashier procedures of 054 that the first commit's callers name
 -- and the schema lacks, written from those callers.
 CREATE PROCEDURE [Entrega_Ultimos_Pedidos]
 @Cliente int = NULL,

@@ -9,8 +9,8 @@ namespace ActiveZip.Tests
 {
     public class AxActiveZipTests
     {
-        // J-007-1: the zip control hosted on a form, its Status event raised for each file as a .NET event
-        // J-051-1: the zip control's interface (ACTIVEZIPLib.ActiveZip): a zip created, a file added,
+        // The zip control hosted on a form, its Status event raised for each file as a .NET event
+        // The zip control's interface (ACTIVEZIPLib.ActiveZip): a zip created, a file added,
         // opened and extracted, with its Status events.
         // The steps are those of the programs' ZipaArquivo / ZipExtrairArquivo, on a control placed
         // on a form as the designer code places it.

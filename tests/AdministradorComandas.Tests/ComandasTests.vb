@@ -27,7 +27,7 @@ Public Class ComandasTests
         Assert.Contains(mensagens, Function(m) m.Contains("chave de segurança 1"))
     End Sub
 
-    ' J-001-7 (the issue's check): the bill check of a table answers with the table's items
+    ' The bill check of a table answers with the table's items
     <Fact>
     Public Sub ConferenciaRespondeItensDaMesa()
         Configura()
@@ -49,7 +49,7 @@ Public Class ComandasTests
         End Try
     End Sub
 
-    ' J-001-4: an order sent by a handheld for a table lands in [Movimentação], closed for the
+    ' An order sent by a handheld for a table lands in [Movimentação], closed for the
     ' kitchen and with the waiter it names; the request's line holds terminal, sector, table,
     ' people, waiter, product, quantity and observation at fixed columns
     <Fact>
@@ -78,7 +78,7 @@ Public Class ComandasTests
         End Try
     End Sub
 
-    ' J-001-11 and J-001-12: a settings field read by table and field name, and a query the
+    ' A settings field read by table and field name, and a query the
     ' handheld sends answered with its one field
     <Fact>
     Public Sub ConfiguracaoEConsultaDoColetor()
@@ -89,7 +89,7 @@ Public Class ComandasTests
         Assert.Equal("LOJA 1", linhas(1))
     End Sub
 
-    ' J-001-2: a waiter's sign-in for a module is refused with a wrong password and accepted with his own
+    ' A waiter's sign-in for a module is refused with a wrong password and accepted with his own
     <Fact>
     Public Sub LoginConfereSenhaDoGarcom()
         Configura()
@@ -105,7 +105,7 @@ Public Class ComandasTests
         End Try
     End Sub
 
-    ' J-001-10: the subgroups shown for sale go to the handheld as XML and JSON
+    ' The subgroups shown for sale go to the handheld as XML and JSON
     <Fact>
     Public Sub SubgruposExportadosEmXmlEJson()
         Configura()
@@ -120,7 +120,7 @@ Public Class ComandasTests
         End Try
     End Sub
 
-    ' J-001-3: a table with items is open (its total and people sent back) and not closed; a table
+    ' A table with items is open (its total and people sent back) and not closed; a table
     ' with none is not open
     <Fact>
     Public Sub MesaAbertaENaoFechada()
@@ -138,7 +138,7 @@ Public Class ComandasTests
         End Try
     End Sub
 
-    ' J-001-8: the table map lists a table in use with its state
+    ' The table map lists a table in use with its state
     <Fact>
     Public Sub MapaListaMesaOcupada()
         Configura()
@@ -154,7 +154,7 @@ Public Class ComandasTests
         End Try
     End Sub
 
-    ' J-001-6: a handheld asks for a table's bill: the account is closed with the people it sends
+    ' A handheld asks for a table's bill: the account is closed with the people it sends
     ' (lines: terminal, sector, sale type, table, people, people for the account, consumption, ...)
     <Fact>
     Public Sub ContaFechaAMesa()
@@ -178,7 +178,7 @@ Public Class ComandasTests
         End Try
     End Sub
 
-    ' J-001-1: a handheld asks for a GUID, then registers with it; a second handheld past the
+    ' A handheld asks for a GUID, then registers with it; a second handheld past the
     ' pocket licence count (Licenca_Pocket = 1) is refused
     <Fact>
     Public Sub RegistroDeColetoresLimitadoPelaLicenca()
@@ -199,7 +199,7 @@ Public Class ComandasTests
         End Try
     End Sub
 
-    ' J-001-9: the happy-hour check prices a table's happy-hour item down by the items that
+    ' The happy-hour check prices a table's happy-hour item down by the items that
     ' discount it (2 x 10,00 less 5,00 makes 7,50 each)
     <Fact>
     Public Sub HappyHourAbateOPrecoDoItem()
@@ -220,7 +220,7 @@ Public Class ComandasTests
         End Try
     End Sub
 
-    ' J-001-5: a handheld cancels a table's item (lines: terminal, print sector, sale type, table,
+    ' A handheld cancels a table's item (lines: terminal, print sector, sale type, table,
     ' operator, reason, item counter): the item leaves the table and its cancellation slip is
     ' spooled for the till's printer
     <Fact>
@@ -252,7 +252,7 @@ Public Class ComandasTests
         End Try
     End Sub
 
-    ' J-001-13: a handheld asks for the menu: the till's own server (here 127.0.0.1, database
+    ' A handheld asks for the menu: the till's own server (here 127.0.0.1, database
     ' COMANDASLOCAL) gets the menu tables of the main server's database in place of its old rows
     <Fact>
     Public Sub CardapioCopiadoDoServidor()
@@ -289,7 +289,7 @@ Public Class ComandasTests
         End Try
     End Sub
 
-    ' J-001-14: the window lists the requests waiting in the folder (one not yet complete stays
+    ' The window lists the requests waiting in the folder (one not yet complete stays
     ' there); Minimizar hides it, and Fechar asks first: answered No, the program goes on
     <Fact>
     Public Sub ListaDePendentesEBotoes()

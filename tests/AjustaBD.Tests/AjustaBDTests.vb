@@ -4,8 +4,7 @@ Imports Xunit
 
 ''' <summary>
 ''' BDNet's steps on a database of its own with the suite's schema (it changes the schema): the
-''' version check and the primary keys (J-009-1), the backup (J-009-3) and the standard indexes
-''' (J-009-4).
+''' version check and the primary keys, the backup and the standard indexes.
 ''' </summary>
 Public Class AjustaBDTests
     Private Const Banco As String = "AJUSTABDTESTE"
@@ -32,7 +31,7 @@ Public Class AjustaBDTests
         Return Ambiente.Consulta("USE [" & Banco & "]; " & sql).Rows.Count > 0
     End Function
 
-    ' J-009-1: the database is at the program's version, and a table that lost its primary key
+    ' The database is at the program's version, and a table that lost its primary key
     ' gets it back
     <Fact>
     Public Sub VersaoDoBancoEChavePrimaria()
@@ -47,7 +46,7 @@ Public Class AjustaBDTests
         Assert.True(Existe("SELECT name FROM sysobjects WHERE id = OBJECT_ID(N'[PK_Lojas]') AND type = 'K'"))
     End Sub
 
-    ' J-009-3: the backup before the update runs to its end, with no error shown
+    ' The backup before the update runs to its end, with no error shown
     <Fact>
     Public Sub BackupDoBanco()
         Dim versao As New claScriptVersao With {.FormProgresso = New frmProgressoAjustaBD}
@@ -57,7 +56,7 @@ Public Class AjustaBDTests
         Assert.Equal(100, versao.FormProgresso.Progresso)
     End Sub
 
-    ' J-009-4: the standard non-clustered indexes are made on the tables that have the columns
+    ' The standard non-clustered indexes are made on the tables that have the columns
     <Fact>
     Public Sub IndicesPadrao()
         Assert.False(Existe("SELECT name FROM sysindexes WHERE id = OBJECT_ID('Clientes') AND name = 'IX_Clientes_Novo'"))

@@ -27,7 +27,7 @@ Public Class AutenticadorTests
         servico.Close()
     End Sub
 
-    ' J-006-1: the service refuses the series and computer of the security file; the program shows
+    ' The service refuses the series and computer of the security file; the program shows
     ' the refusal and writes neither the security file nor a licence
     <Fact>
     Public Sub AutenticacaoRecusadaPeloServico()
@@ -43,7 +43,7 @@ Public Class AutenticadorTests
         tela.Dispose()
     End Sub
 
-    ' J-006-1: without a security file, or with one whose series is not 9670/9671, the service is
+    ' Without a security file, or with one whose series is not 9670/9671, the service is
     ' not asked
     <Fact>
     Public Sub SerieForaDaFaixaNaoConsultaServico()
@@ -57,7 +57,7 @@ Public Class AutenticadorTests
         tela.Dispose()
     End Sub
 
-    ' J-006-2: the security file for a series and computer number holds both, encrypted with the
+    ' The security file for a series and computer number holds both, encrypted with the
     ' program's key, as Procurar reads them back
     <Fact>
     Public Sub ArquivoDeSegurancaDaSerieEComputador()
@@ -73,7 +73,7 @@ Public Class AutenticadorTests
         tela.Dispose()
     End Sub
 
-    ' J-006-3: Fulano shows this machine's address
+    ' Fulano shows this machine's address
     <Fact>
     Public Sub FulanoMostraIpLocal()
         Dim tela As New Form1

@@ -10,10 +10,10 @@ namespace BLL.Tests
     /// </summary>
     public class ComboTests
     {
-        // J-053-1: a table with one item of each of a combo's two subgroups makes the combo, and its
+        // A table with one item of each of a combo's two subgroups makes the combo, and its
         // discount is the table's; with one of them only, there is none
         [Fact]
-        public void J053_1_ComboDaMesaDaSeuDesconto()
+        public void ComboDaMesaDaSeuDesconto()
         {
             Ambiente.Prepara();
             const string limpa = "DELETE FROM [Movimentação] WHERE [Mesa] IN (95300, 95301); DELETE FROM [Estoque] WHERE [Código Produto] IN (95301, 95302); " +

@@ -18,7 +18,7 @@ namespace BLL.Tests
     public class DadosTests
     {
         [Fact]
-        public void J022_1_UmaTransacaoPorUnidadeDeTrabalho()
+        public void UmaTransacaoPorUnidadeDeTrabalho()
         {
             Ambiente.Prepara();
             string tabela = "[Teste 022 " + Guid.NewGuid().ToString("N") + "]";
@@ -37,7 +37,7 @@ namespace BLL.Tests
         }
 
         [Fact]
-        public void J035_1_ArquivoAuxiliarDoEcfCifradoELido()
+        public void ArquivoAuxiliarDoEcfCifradoELido()
         {
             Ambiente.Prepara();
             File.WriteAllText("C:/Ms/MisterChefNet/PDV/ECF.seg", "");
@@ -51,7 +51,7 @@ namespace BLL.Tests
         }
 
         [Fact]
-        public void J016_1_ModeloEPortaDoEcf()
+        public void ModeloEPortaDoEcf()
         {
             Ambiente.Prepara();
             Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [Modelo ECF] = 'BEMATECH MP-4000', [Porta ECF] = 3");
@@ -62,7 +62,7 @@ namespace BLL.Tests
         }
 
         [Fact]
-        public void J016_2_VendaImpressaSaiDaFila()
+        public void VendaImpressaSaiDaFila()
         {
             Ambiente.Prepara();
             Ambiente.Consulta("INSERT INTO [G-ECF Comandos] ([Nsu], [Nº Cupom], [Finalizado]) VALUES (9016, 1, 0); INSERT INTO [G-ECF Dados] ([Nsu]) VALUES (9016); INSERT INTO [GECFCartoes] ([NSU]) VALUES (9016)");
@@ -78,7 +78,7 @@ namespace BLL.Tests
         // The card copies of a command's DLL TEF sales, read one sale after the other on the
         // manager's data layer before each is printed.
         [Fact]
-        public void J016_4_ViasDoCartaoDeCadaVendaDoComando()
+        public void ViasDoCartaoDeCadaVendaDoComando()
         {
             Ambiente.Prepara();
             string primeira = Guid.NewGuid().ToString(), segunda = Guid.NewGuid().ToString();
@@ -96,7 +96,7 @@ namespace BLL.Tests
         }
 
         [Fact]
-        public void J016_3_ContadoresDaUltimaReducaoZ()
+        public void ContadoresDaUltimaReducaoZ()
         {
             Ambiente.Prepara();
             Ambiente.Consulta("INSERT INTO [Mapa Resumo] ([Nº Serie ECF], [CRZ], [CRO], [COO], [Venda Bruta]) VALUES ('SER016', 4, 1, 300, '900')");
@@ -109,7 +109,7 @@ namespace BLL.Tests
         }
 
         [Fact]
-        public void J053_2_CombosVendidosGravadosNumeradosECancelados()
+        public void CombosVendidosGravadosNumeradosECancelados()
         {
             Ambiente.Prepara();
             var vendido = new ComboVendido { NumLoja = 1, NSU = 9053, CodigoCombo = 2, ValorDesconto = 3.5m, DataVenda = DateTime.Now.ToString(), NumSerieECF = "", GuidVenda = Guid.NewGuid(), Itens = new List<CombosVendidosItem> { new CombosVendidosItem { CodigoProduto = 10, Preco = 8, Quantidade = 1 } } };

@@ -13,7 +13,7 @@ namespace BLL.Tests
     public class EcfBLLTests
     {
         [Fact]
-        public void J010_3_EcfConfiguradoPeloBanco()
+        public void EcfConfiguradoPeloBanco()
         {
             Ambiente.Prepara();
             Ambiente.Consulta("UPDATE [Configurações Periféricos] SET [Modelo ECF] = 'EPSON TM-T81', [Porta ECF] = 4");
@@ -24,7 +24,7 @@ namespace BLL.Tests
         }
 
         [Fact]
-        public void J010_2_VendaSemArquivoAuxiliarDoEcf()
+        public void VendaSemArquivoAuxiliarDoEcf()
         {
             Ambiente.Prepara();
             var bll = new EcfBLL(false, new ClasseFuncoesGerais());

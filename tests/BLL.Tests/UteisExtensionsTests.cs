@@ -9,7 +9,7 @@ namespace BLL.Tests
     public class UteisExtensionsTests
     {
         [Fact]
-        public void J074_1_ConversoesTolerantesANuloEDBNull()
+        public void ConversoesTolerantesANuloEDBNull()
         {
             Ambiente.Prepara();
             Assert.Equal(0m, DBNull.Value.ToDecimal());
@@ -22,7 +22,7 @@ namespace BLL.Tests
         }
 
         [Fact]
-        public void J074_2_CamposDoSpedPeloTipo()
+        public void CamposDoSpedPeloTipo()
         {
             Ambiente.Prepara();
             Assert.Equal("00042", "42".SetPadraoSped(TipoDadoEFD.Numerico, 5, 0, true));
@@ -34,21 +34,21 @@ namespace BLL.Tests
         }
 
         [Fact]
-        public void J074_3_LinhasDoComprovanteTef()
+        public void LinhasDoComprovanteTef()
         {
             string texto = "029-000 = \"VIA CLIENTE\"" + Environment.NewLine + "030-000 = \"x\"" + Environment.NewLine + "029-001 = \"TOTAL\"";
             Assert.Equal(new List<string> { "VIA CLIENTE", "TOTAL" }, Uteis.GetTextoTef("029", texto));
         }
 
         [Fact]
-        public void J074_3_LinhaDoComprovanteSemTextoNaoImpedeAsOutras()
+        public void LinhaDoComprovanteSemTextoNaoImpedeAsOutras()
         {
             string texto = "029-000 = \"VIA CLIENTE\"" + Environment.NewLine + "029-001 = " + Environment.NewLine + "029-002 = \"TOTAL\"";
             Assert.Equal(new List<string> { "VIA CLIENTE", "TOTAL" }, Uteis.GetTextoTef("029", texto));
         }
 
         [Fact]
-        public void J074_4_LogSqlNoLogDaBibliotecaPrincipal()
+        public void LogSqlNoLogDaBibliotecaPrincipal()
         {
             Ambiente.Prepara();
             File.WriteAllText("C:/Ms/SelleRioNet/sellerionet.ini", "[Geral]\r\nGravaLogSql=1\r\n");

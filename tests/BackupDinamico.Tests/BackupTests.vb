@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' J-024-1: on a till, the backup copies the data server's tables ([Rede], MISTERCHEFNET) into
+''' On a till, the backup copies the data server's tables ([Rede], MISTERCHEFNET) into
 ''' the till's own database ([Rede Local], here MISTERCHEFNETCAIXA on the same stand-in) when it
 ''' opens, one grid row per table.
 ''' </summary>

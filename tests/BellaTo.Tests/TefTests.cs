@@ -11,7 +11,7 @@ namespace BellaTo.Tests
 {
     public class TefTests
     {
-        // J-061-2: the card type is chosen on the selection screen by its digit; the payment takes
+        // The card type is chosen on the selection screen by its digit; the payment takes
         // the form the screen's key names, which the program compares as Debito.
         [Fact]
         public void SitefCardTypeChosenByDigit()

@@ -76,9 +76,9 @@ Public Class ControleCalendarioTests
         Next
     End Sub
 
-    ' J-011-1, J-011-2: the days' values shown, and the day clicked given to the host with its value
+    ' The days' values shown, and the day clicked given to the host with its value
     <Fact>
-    Public Sub J011_1_2_ValoresDeTresDiasNosSeusDiasComTotalEDiaEscolhido()
+    Public Sub ValoresDeTresDiasNosSeusDiasComTotalEDiaEscolhido()
         Using f As New Form
             Dim c = Calendario(f, "Todos")
             Assert.Equal("1=10,50 10=20,00 20=30,25 total=60,75", Valores(c))

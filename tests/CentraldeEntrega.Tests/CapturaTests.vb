@@ -75,7 +75,7 @@ Public Class CapturaTests
         Assert.Contains(mensagens, Function(m) m.Contains("chave de segurança 1"))
     End Sub
 
-    ' J-067-1 (the issue's check): the capture pass's first step reads the orders waiting at the
+    ' The capture pass's first step reads the orders waiting at the
     ' central for this store through the central's web service; a seeded order is among them
     ' with its item, and an order already captured is not
     <Fact>
@@ -131,7 +131,7 @@ Public Class CapturaTests
         Assert.True(ok, nome & ": " & String.Join(" | ", mensagens))
     End Sub
 
-    ' J-067-1: the capture pass's load step reads a seeded order and its customer from the central,
+    ' The capture pass's load step reads a seeded order and its customer from the central,
     ' sells its item on the store's delivery table, records the customer, closes the account and
     ' sends the order out for delivery (table -8888); the central marks it captured
     <Fact>
@@ -152,7 +152,7 @@ Public Class CapturaTests
         End Try
     End Sub
 
-    ' J-067-2: an order the central cancelled whole (its rows gone there, a cancellation row for
+    ' An order the central cancelled whole (its rows gone there, a cancellation row for
     ' this store left) loses its items and its account at the store; the cancellation row is removed
     <Fact>
     Public Sub PedidoCanceladoNaCentralCanceladoNaLoja()
@@ -173,7 +173,7 @@ Public Class CapturaTests
         End Try
     End Sub
 
-    ' J-067-6: the central asks to block a captured order (an operator edits it there): the store
+    ' The central asks to block a captured order (an operator edits it there): the store
     ' takes the customer's lock, answers that the order is blocked and removes the request
     <Fact>
     Public Sub PedidoBloqueadoAPedidoDaCentral()
@@ -193,7 +193,7 @@ Public Class CapturaTests
         End Try
     End Sub
 
-    ' J-067-4: a captured order leaves the store with its delivery person: the dispatch recorded at
+    ' A captured order leaves the store with its delivery person: the dispatch recorded at
     ' the store reaches the central's order (delivery person, trip estimate) and the store's record goes
     <Fact>
     Public Sub SaidaDoEntregadorEnviadaACentral()
@@ -215,7 +215,7 @@ Public Class CapturaTests
         End Try
     End Sub
 
-    ' J-067-5: the status pass records this store's status at the central and at the store
+    ' The status pass records this store's status at the central and at the store
     <Fact>
     Public Sub StatusDaLojaGravadoNaCentralENaLoja()
         Central_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
@@ -232,7 +232,7 @@ Public Class CapturaTests
         End Try
     End Sub
 
-    ' J-067-7: the cash check at start takes the register already open: its day and period become
+    ' The cash check at start takes the register already open: its day and period become
     ' the program's
     <Fact>
     Public Sub CaixaAbertoAdotadoNoInicio()
@@ -250,7 +250,7 @@ Public Class CapturaTests
             Local_("DELETE FROM [Abertura Caixa] WHERE [Operador Abertura] = 'CAIXA CE'")
         End Try
     End Sub
-    ' J-067-3: an order captured from the central and received at the store (054's delivery receipt
+    ' An order captured from the central and received at the store (054's delivery receipt
     ' leaves it in [Pedidos Recebidos Central Entrega]) is reconciled by the capture pass: at the
     ' central it goes to the store's table with the customer's last order recorded, and the store's
     ' row goes
@@ -276,7 +276,7 @@ Public Class CapturaTests
         End Try
     End Sub
 
-    ' J-067-8: signed in as 9999 the screen offers Capturar, which runs the capture pass (the
+    ' Signed in as 9999 the screen offers Capturar, which runs the capture pass (the
     ' central's order sold at the store); Fim closes it once an operator with the right to it gives
     ' his password on the keypad
     <Fact>

@@ -65,7 +65,7 @@ namespace Classes.Tests
         readonly Ambiente ambiente;
         public AtualizaCardapioTests(Ambiente ambiente) { this.ambiente = ambiente; }
 
-        // J-003-1: as the store's updater copies a menu table: the columns of the local table, the rows of
+        // As the store's updater copies a menu table: the columns of the local table, the rows of
         // the central one through the service, then inserts and updates in the local one.
         [Fact]
         public void CopiaDaCentralPreencheTabelaLocal()
@@ -94,7 +94,7 @@ namespace Classes.Tests
             }
         }
 
-        // J-003-2: the store's menu version against the central one.
+        // The store's menu version against the central one.
         // The versions compare by number: 2.9 is older than 2.10.
         [Fact]
         public void CardapioDaLojaMaisAntigoQueOCentralPedeAtualizacao()
@@ -140,7 +140,7 @@ namespace Classes.Tests
             Assert.Equal("0", Funcoes.FormatByType("BIT", ""));
         }
 
-        // J-003-3: support e-mailed after an update through the central service.
+        // Support e-mailed after an update through the central service.
         // Behind the licence check: the licence it leaves in Parametros goes into the mail.
         [Fact]
         public void SuporteRecebeEmailDaAtualizacao()

@@ -8,7 +8,7 @@ namespace Classes.Tests
 {
     public class ContratoWsMasterTests
     {
-        // J-004-1: the central service's contract of the client library (its operations' names,
+        // The central service's contract of the client library (its operations' names,
         // namespace and actions) reaches the service: a query sent to a database comes back with
         // its rows
         [Fact]

@@ -25,7 +25,7 @@ namespace Classes.Tests
             try { Ambiente.Sql(banco, sql); } catch (SqlException) { }
         }
 
-        // J-003-4: the update package as RetornaAtualizacao builds it once the licence is read (the
+        // The update package as RetornaAtualizacao builds it once the licence is read (the
         // licence the check leaves in Parametros): the store's stores listed, Versao.xml written
         // with the base and menu versions, then the central store's menu order zipped as
         // OrdenaCardapio.zip, its hash recorded in Versao.xml

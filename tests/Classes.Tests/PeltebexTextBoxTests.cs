@@ -7,7 +7,7 @@ namespace Classes.Tests
 {
     public class PeltebexTextBoxTests
     {
-        // J-003-5: the updater's text box takes its focus colour when it gets the focus and its
+        // The updater's text box takes its focus colour when it gets the focus and its
         // other colour when it loses it; set to numbers only, it refuses a letter and keeps digits
         [Fact]
         public void CorDoFocoENumerosApenas()

@@ -6,7 +6,7 @@ Imports Xunit
 Public Class BancoTests
 
     <Fact>
-    Public Sub J012_4_ComandosEConsultasNoBanco()
+    Public Sub ComandosEConsultasNoBanco()
         Ambiente.Prepara()
         Dim cls As New ClasseFuncoesGerais
         Dim tabela As String = "[Teste 012 " & Guid.NewGuid().ToString("N") & "]"
@@ -28,7 +28,7 @@ Public Class BancoTests
     End Sub
 
     <Fact>
-    Public Sub J012_29_ErroGravadoNaTabela()
+    Public Sub ErroGravadoNaTabela()
         Ambiente.Prepara()
         Config.TerminalNumero = "32"
         Dim texto As String = "falha de teste " & Guid.NewGuid().ToString("N")

@@ -5,7 +5,7 @@ Imports Xunit
 Public Class CaixaTests
 
     <Fact>
-    Public Sub J012_12_CaixaAbertoEFechado()
+    Public Sub CaixaAbertoEFechado()
         Ambiente.Prepara()
         Config.CaixaNumero = "7" ' the register number a passed licence check leaves
         Dim cls As New ClasseFuncoesGerais

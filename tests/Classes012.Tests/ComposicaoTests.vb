@@ -5,7 +5,7 @@ Imports Xunit
 Public Class ComposicaoTests
 
     <Fact>
-    Public Sub J012_7_ItemVendidoGravaSuaComposicao()
+    Public Sub ItemVendidoGravaSuaComposicao()
         Ambiente.Prepara()
         Dim guidVenda As String = Guid.NewGuid().ToString()
         ' a burger made of a bun and 0,15 kg of meat

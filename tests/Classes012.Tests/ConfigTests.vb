@@ -6,7 +6,7 @@ Imports Xunit
 Public Class ConfigTests
 
     <Fact>
-    Public Sub J012_2_ConexoesDoIniComSenhaDecifrada()
+    Public Sub ConexoesDoIniComSenhaDecifrada()
         Ambiente.Prepara()
         Dim esperado As String = "data source=localhost;database=MISTERCHEFNET; UID=sa; pwd=" & Ambiente.Senha & ";Pooling = false;TimeOut=300"
         Assert.Equal(esperado, Config.ConexaoDados)
@@ -21,7 +21,7 @@ Public Class ConfigTests
     End Sub
 
     <Fact>
-    Public Sub J012_1_ConfiguracoesDasTabelasSemLicenca()
+    Public Sub ConfiguracoesDasTabelasSemLicenca()
         Ambiente.Prepara()
         Ambiente.Consulta("UPDATE [Configurações Vendas] SET [Cobrar Serviço] = 1, [Valor Serviço] = 10")
         Config.ConfigEstado = "SP" ' the store's state, which a passed licence check leaves

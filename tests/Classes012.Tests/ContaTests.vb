@@ -5,7 +5,7 @@ Imports Xunit
 Public Class ContaTests
 
     <Fact>
-    Public Sub J012_8_ContaDaMesaTransferidaEFechada()
+    Public Sub ContaDaMesaTransferidaEFechada()
         Ambiente.Prepara()
         ClasseFuncoesGerais.ConfigLoja = "1" ' the store the program loads at start
         Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (21, 22); DELETE FROM [Contas Fechadas] WHERE [Mesa] IN (21, 22); " &

@@ -5,7 +5,7 @@ Imports Xunit
 Public Class EntregaTests
 
     <Fact>
-    Public Sub J012_14_EnderecoDeEntregaPeloCep()
+    Public Sub EnderecoDeEntregaPeloCep()
         Ambiente.Prepara()
         Ambiente.Consulta("DELETE FROM [cep] WHERE [cep] = '01310100'; INSERT INTO [cep] ([cep], [NOME_RUA], [Bairro], [CIDADE], [UF], [Taxa de Entrega]) VALUES ('01310100', 'AVENIDA PAULISTA', 'BELA VISTA', 'SAO PAULO', 'SP', 7.5)")
         Dim cls As New ClasseFuncoesGerais

@@ -4,7 +4,7 @@ Imports Xunit
 Public Class ErroTests
 
     <Fact>
-    Public Sub J012_29_ErroGravadoNoArquivoDeLog()
+    Public Sub ErroGravadoNoArquivoDeLog()
         Ambiente.Prepara() ' the INI's [Geral] GravaLogErro=1
         Dim texto As String = "falha de teste " & Guid.NewGuid().ToString("N")
         Call New ClassesMisterChefNet.claErro().GravaLogErro(New InvalidOperationException(texto), Me, "Comando: SELECT 1")

@@ -5,7 +5,7 @@ Imports Xunit
 Public Class EstoqueTests
 
     <Fact>
-    Public Sub J012_15_InventarioContadoEmUnidadeDeCompra()
+    Public Sub InventarioContadoEmUnidadeDeCompra()
         Ambiente.Prepara()
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 501; DELETE FROM [Inventario] WHERE [Código Produto] = 501; DELETE FROM [HistoricoMovimentacaoEstoque] WHERE [CodigoProduto] = 501; " &
                           "INSERT INTO [Estoque] ([Código Produto], [Produto], [Loja], [Quantidade Estoque]) VALUES (501, 'REFRIGERANTE LATA', 1, 10)")

@@ -5,7 +5,7 @@ Imports Xunit
 Public Class FinanceiroTests
 
     <Fact>
-    Public Sub J012_13_ContaAPagarLancadaComVencimentoEmDiaUtil()
+    Public Sub ContaAPagarLancadaComVencimentoEmDiaUtil()
         Ambiente.Prepara()
         Dim cls As New ClasseFuncoesGerais
         Dim documento As String = "NF " & Guid.NewGuid().ToString("N").Substring(0, 8)

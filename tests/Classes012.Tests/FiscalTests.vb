@@ -4,7 +4,7 @@ Imports Xunit
 Public Class FiscalTests
 
     <Fact>
-    Public Sub J012_22_CamposSintegraENomeCotepe()
+    Public Sub CamposSintegraENomeCotepe()
         Ambiente.Prepara()
         Dim cls As New ClasseFuncoesGerais
         ' a Sintegra record is built from fixed-width fields: text padded right, amounts with

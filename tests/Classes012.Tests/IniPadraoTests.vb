@@ -3,7 +3,7 @@ Imports Xunit
 
 Public Class IniPadraoTests
 
-    ' J-005-1: the menu updater's utility writes the default Misterchefnet.ini where there is none:
+    ' The menu updater's utility writes the default Misterchefnet.ini where there is none:
     ' the customer's store, the network sections on this computer's MISTERCHEFNET, the central web
     ' service's address, its sections apart by blank lines; a file already there is left as it is
     <Fact>

@@ -6,7 +6,7 @@ Imports Xunit
 Public Class IniTests
 
     <Fact>
-    Public Sub J012_3_AlteracoesDoIniVindasDoBanco()
+    Public Sub AlteracoesDoIniVindasDoBanco()
         Ambiente.Prepara()
         Config.ConfigVersao = "01" : Config.ConfigRelease = "26" ' the version the program reads at start
         Dim cls As New ClasseFuncoesGerais

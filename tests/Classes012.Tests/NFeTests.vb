@@ -26,7 +26,7 @@ Public Class NFeTests
     End Function
 
     <Fact>
-    Public Sub J012_18_NFeMontadaAssinadaESalvaParaEnvio()
+    Public Sub NFeMontadaAssinadaESalvaParaEnvio()
         Ambiente.Prepara()
         Dim nomeCertificado As String = "CN=RESTAURANTE NFE " & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
         CertificadoDeTeste.PoeNaLoja(nomeCertificado.Substring(3))

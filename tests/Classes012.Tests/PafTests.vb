@@ -7,7 +7,7 @@ Imports Xunit
 Public Class PafTests
 
     <Fact>
-    Public Sub J012_17_ArquivoPafComEadQueConfere()
+    Public Sub ArquivoPafComEadQueConfere()
         Ambiente.Prepara()
         ' the store's PAF-ECF key pair, as the program's installation leaves it
         Dim rsa As New RSACryptoServiceProvider(1024)

@@ -3,16 +3,16 @@ Imports ClassesMisterChefNet
 Imports Xunit
 
 ''' <summary>
-''' The card payments through TEF (J-012-21) against the TEF manager's stand-in (stubs/Tef) on the
+''' The card payments through TEF against the TEF manager's stand-in (stubs/Tef) on the
 ''' exchange folder the default [TEF Padrao] settings name (PayGo, C:\TEF_DIAL\).
 ''' </summary>
 Public Class TefTests
 
-    ' J-012-21's approval and confirmation run in TalraRel.Tests' TefTests (the counter sale paid by
+    ' The TEF's approval and confirmation run in TalraRel.Tests' TefTests (the counter sale paid by
     ' card); here the refusal: a request with no amount is declined by the manager, its message is
     ' shown and nothing is left pending, neither at the manager nor in the stored answer
     <Fact>
-    Public Sub J012_21_TefRecusadoMostraMensagemDoGerenciador()
+    Public Sub TefRecusadoMostraMensagemDoGerenciador()
         Ambiente.Prepara()
         If Directory.Exists("C:/TEF_DIAL") Then Directory.Delete("C:/TEF_DIAL", True)
         Dim resultado As ResultadoTransacaoTEF = Nothing

@@ -5,7 +5,7 @@ Imports Xunit
 Public Class VendaTests
 
     <Fact>
-    Public Sub J012_7_ItemVendidoNaMesa()
+    Public Sub ItemVendidoNaMesa()
         Ambiente.Prepara()
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 601; DELETE FROM [Movimentação] WHERE [Mesa] = 12; " &
                           "INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Produto], [Loja], [Preço Venda], [Quantidade Estoque], [Local Impressão], [Cobrar Serviço], [Produto Composto]) " &

@@ -5,7 +5,7 @@ Imports Xunit
 Public Class ZipTests
 
     <Fact>
-    Public Sub J012_30_ArquivoZipadoComSenhaEExtraido()
+    Public Sub ArquivoZipadoComSenhaEExtraido()
         Ambiente.Prepara()
         Directory.CreateDirectory("C:/Ms/MisterChefNet/Envio")
         File.WriteAllText("C:/Ms/MisterChefNet/Envio/vendas.txt", "COO 000123;TOTAL 45,90")

@@ -9,7 +9,7 @@ namespace ComandaEletronica.Tests
 {
     public class ComandaEletronicaTests
     {
-        // J-013-1: the employees' load file of the order pad in its DTO shape, to JSON and back
+        // The employees' load file of the order pad in its DTO shape, to JSON and back
         [Fact]
         public void CargaDeFuncionariosDoColetorViraJsonEVolta()
         {

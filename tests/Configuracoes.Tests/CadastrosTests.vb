@@ -21,7 +21,7 @@ Public Class CadastrosTests
         Assert.Contains(mensagens, Function(m) m.Contains("chave de segurança 1"))
     End Sub
 
-    ' J-014-15: the operator's password and the screen's right
+    ' The operator's password and the screen's right
     <Fact>
     Public Sub SenhaDoOperadorComDireitoNaTela()
         Dim seg = CType(Tela.DoModulo("seg"), ClassesMisterChefNet.ClasseSegurancaInterna)
@@ -44,7 +44,7 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 7014; DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 7014")
     End Sub
 
-    ' J-014-6: a printer model's control codes
+    ' A printer model's control codes
     <Fact>
     Public Sub CodigosDaImpressoraGravados()
         Ambiente.Consulta("DELETE FROM [ImpressorasCodigos] WHERE [Código Impressora] = 7014; " &
@@ -61,7 +61,7 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [ImpressorasCodigos] WHERE [Código Impressora] = 7014")
     End Sub
 
-    ' J-014-13: the reports the fiscal printer prints as management reports
+    ' The reports the fiscal printer prints as management reports
     <Fact>
     Public Sub RelatoriosGerenciaisGravadosELidos()
         Ambiente.Consulta("DELETE FROM [ConfigRelGeren]")
@@ -79,7 +79,7 @@ Public Class CadastrosTests
         End Using
     End Sub
 
-    ' J-014-12: the SAT web services' proxy
+    ' The SAT web services' proxy
     <Fact>
     Public Sub ProxyDoSatNoIni()
         Using f As New FRM_Configuracoes_SAT_Proxy
@@ -92,7 +92,7 @@ Public Class CadastrosTests
         Assert.Equal("loja", Config.LeDadoArquivoIni("Proxy", "Usuario", "", "C:\ms\misterchefnet\misterchefnet.ini"))
     End Sub
 
-    ' J-014-2: the cash drawer of a Bematech fiscal printer opens (the printer's driver logs it)
+    ' The cash drawer of a Bematech fiscal printer opens (the printer's driver logs it)
     <Fact>
     Public Sub GavetaDaImpressoraFiscalAbre()
         IO.File.Delete("BemaFI32.txt")

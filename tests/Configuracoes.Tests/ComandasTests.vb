@@ -11,8 +11,7 @@ Public Class ComandasTests
         Tela.Prepara()
     End Sub
 
-    ' J-014-9
-    ' J-041-1: opening the screen registers the suite's skins (041's assembly, VeldaTro's among them)
+    ' Opening the screen registers the suite's skins (041's assembly, VeldaTro's among them)
     <Fact>
     Public Sub ImpressoraDoSetorVaiParaOIniDoSetor()
         Ambiente.Consulta("DELETE FROM [Setores de Impressão RF] WHERE [Código Setor] = 715; " &

@@ -16,7 +16,7 @@ Public Class GavetaTests
         If Not IO.File.Exists("C:/Ms/SelleRioNet/Sellerionet.ini") Then symlink("sellerionet.ini", "C:/Ms/SelleRioNet/Sellerionet.ini")
     End Sub
 
-    ' J-012-11: the drawer of a Bematech non-fiscal printer on the network (port ETH, the printer's
+    ' The drawer of a Bematech non-fiscal printer on the network (port ETH, the printer's
     ' address from the INI) is opened by the library's ImpressoraNaoFiscal: the port opened at that
     ' address, the drawer's command sent (the MP2032 driver's file of that port keeps it), the port
     ' closed

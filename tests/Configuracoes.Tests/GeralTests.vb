@@ -21,7 +21,6 @@ Public Class GeralTests
         Return f
     End Function
 
-    ' J-014-1
     <Fact>
     Public Sub GravarGuardaNaTabelaENoIniELeDeNovo()
         Dim marcado As Boolean

@@ -47,7 +47,6 @@ Public Class GeralTrabalhosTests
         Return t
     End Function
 
-    ' J-014-3
     <Fact>
     Public Sub EmailDeTesteEnviado()
         Dim ouvinte As New TcpListener(IPAddress.Loopback, 0)
@@ -74,7 +73,7 @@ Public Class GeralTrabalhosTests
         End Try
     End Sub
 
-    ' J-014-4: the login is refused with blanks in it, and without the Conecta program
+    ' The login is refused with blanks in it, and without the Conecta program
     <Fact>
     Public Sub LoginConectaVerificado()
         Dim f = Abre()
@@ -92,7 +91,7 @@ Public Class GeralTrabalhosTests
         End Try
     End Sub
 
-    ' J-014-5: a TEF client (SiTef) and its terminal
+    ' A TEF client (SiTef) and its terminal
     <Fact>
     Public Sub ClienteTefGravado()
         Dim f = Abre()

@@ -11,7 +11,6 @@ Public Class ProdutosTests
         Tela.Prepara()
     End Sub
 
-    ' J-014-14
     <Fact>
     Public Sub ProdutoEscolhidoPeloCodigo()
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 714014; " &

@@ -11,7 +11,6 @@ Public Class SatTests
         Tela.Prepara()
     End Sub
 
-    ' J-014-12
     <Fact>
     Public Sub ConfiguracaoDoSatGravada()
         Ambiente.Consulta("DELETE FROM [ModelosSAT] WHERE [CodigoModelo] = '714'; " &

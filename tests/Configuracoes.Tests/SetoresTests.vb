@@ -11,7 +11,6 @@ Public Class SetoresTests
         Tela.Prepara()
     End Sub
 
-    ' J-014-10
     <Fact>
     Public Sub SetorIncluidoComSeuIni()
         Ambiente.Consulta("DELETE FROM [Setores de Impressão RF] WHERE [Código Setor] = 714")
@@ -31,7 +30,6 @@ Public Class SetoresTests
         Ambiente.Consulta("DELETE FROM [Setores de Impressão RF] WHERE [Código Setor] = 714")
     End Sub
 
-    ' J-014-8
     <Fact>
     Public Sub IpDoTerminalIncluido()
         Ambiente.Consulta("DELETE FROM [Terminal IP] WHERE [Terminal] = 714")

@@ -16,7 +16,6 @@ Public Class SetoresVendaTests
         Ambiente.Consulta("DELETE FROM [SetoresVenda] WHERE [IDTIPOTELA] = 716; DELETE FROM [Funcionarios Cadastro Telas] WHERE [TELA] = 'MESA - VARANDA 716'")
     End Sub
 
-    ' J-014-11
     <Fact>
     Public Sub SetorDeVendaCadastradoAtivo()
         Limpa()

@@ -26,7 +26,6 @@ Public Class TerminaisTests
         Return f
     End Function
 
-    ' J-014-7
     <Fact>
     Public Sub ImpressoraPadraoDoTerminalVaiParaTerminaisIni()
         IO.File.Delete("C:/Ms/MisterChefNet/Terminais.ini")

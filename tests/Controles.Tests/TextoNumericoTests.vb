@@ -24,7 +24,7 @@ Public Class TextoNumericoTests
     End Function
 
     <Fact>
-    Public Sub J021_1_CpfEMoedaFormatadosNaDigitacaoECpfInvalidoRecusado()
+    Public Sub CpfEMoedaFormatadosNaDigitacaoECpfInvalidoRecusado()
         Assert.Equal("123.456.789-09", Digitado(Controles.TextoNumerico.TipoFormatacao.CPF, "12345678909"))
         Assert.Equal("1234,56", Digitado(Controles.TextoNumerico.TipoFormatacao.Moeda, "1234.5a6"))
         Using t As New Controles.TextoNumerico With {.Formatacao = Controles.TextoNumerico.TipoFormatacao.CPF, .Text = "123.456.789-00"}

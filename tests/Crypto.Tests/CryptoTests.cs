@@ -10,7 +10,7 @@ namespace Crypto.Tests
 {
     public class CryptoTests
     {
-        // J-015-1: Rijndael keys made, a text encrypted and decrypted, the keys wrapped by the certificate's RSA
+        // Rijndael keys made, a text encrypted and decrypted, the keys wrapped by the certificate's RSA
         [Fact]
         public void TextEncryptedWithKeysWrappedByCertificateComesBackEqual()
         {
@@ -26,7 +26,7 @@ namespace Crypto.Tests
             Assert.Equal("Sócio 123; CPF 111.444.777-35", plain);
         }
 
-        // J-015-2: an encrypted text file written line by line and read back
+        // An encrypted text file written line by line and read back
         [Fact]
         public void LinesWrittenEncryptedAreReadBack()
         {

@@ -2,7 +2,7 @@ Imports System.IO
 Imports Xunit
 
 ''' <summary>
-''' J-020-1: DarumaFW run as start runs it, in the working folder, beside the window manager's
+''' DarumaFW run as start runs it, in the working folder, beside the window manager's
 ''' stand-in (stubs/native/bin/ativador) that activates its window: for a DARUMA 600 the
 ''' framework's XML (stubs/native/daruma.c, in the working folder, where the program looks for it
 ''' as the system folder) gets ControleAutomatico set, the ECF's registry values and the

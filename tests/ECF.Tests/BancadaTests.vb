@@ -27,7 +27,7 @@ Public Class BancadaTests
         Return If(File.Exists("BemaFI32.txt"), File.ReadAllText("BemaFI32.txt"), "")
     End Function
 
-    ' J-034-1: the COO button reads the printer's receipt counter and shows the next receipt's number
+    ' The COO button reads the printer's receipt counter and shows the next receipt's number
     <Fact>
     Public Sub COOLidoDaImpressora()
         Dim retorno As String = Nothing

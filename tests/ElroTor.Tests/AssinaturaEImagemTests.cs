@@ -38,7 +38,7 @@ namespace ElroTor.Tests
         }
 
         [Fact]
-        public void J060_5_AssinaturaDoACConfereComOCertificadoDoRepositorio()
+        public void AssinaturaDoACConfereComOCertificadoDoRepositorio()
         {
             var certificado = CertificadoDoAC();
             var repositorio = new X509Store(StoreName.My, StoreLocation.CurrentUser);
@@ -75,7 +75,7 @@ namespace ElroTor.Tests
         }
 
         [Fact]
-        public void J060_6_ImagensDoQrCodeEDoCabecalho()
+        public void ImagensDoQrCodeEDoCabecalho()
         {
             string pasta = Path.Combine(Path.GetTempPath(), "ElroTor" + Guid.NewGuid().ToString("N"));
             Directory.CreateDirectory(pasta);

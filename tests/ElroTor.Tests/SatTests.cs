@@ -52,7 +52,7 @@ namespace ElroTor.Tests
         }
 
         [Fact]
-        public void J060_1_VendaAutorizadaPeloSatECancelada()
+        public void VendaAutorizadaPeloSatECancelada()
         {
             var venda = _ambiente.Vender(_configuracao);
 
@@ -78,7 +78,7 @@ namespace ElroTor.Tests
         }
 
         [Fact]
-        public void J060_2_MenuSatConsultaOSatESuasSessoes()
+        public void MenuSatConsultaOSatESuasSessoes()
         {
             var menu = new MenuSat.MenuSat(_configuracao);
             var venda = _ambiente.Vender(_configuracao);
@@ -104,7 +104,7 @@ namespace ElroTor.Tests
         }
 
         [Fact]
-        public void J060_3_XmlDaVendaNoLeiauteDoCFe()
+        public void XmlDaVendaNoLeiauteDoCFe()
         {
             var xml = XDocument.Load(_ambiente.Venda(_configuracao).GerarXmlEnvioVenda());
 
@@ -125,7 +125,7 @@ namespace ElroTor.Tests
         [Theory]
         [InlineData("BEMATECH 4200 TH", "MP2032_COM7.txt")]
         [InlineData("DARUMA DR700", "DarumaDual_COM7.txt")]
-        public void J060_4_ExtratoImpressoNaMiniImpressora(string modelo, string arquivoImpressora)
+        public void ExtratoImpressoNaMiniImpressora(string modelo, string arquivoImpressora)
         {
             _configuracao.Impressora.ModeloImpressora = modelo;
             _configuracao.Impressora.ImprimeQrCodeNativo = true;
@@ -142,7 +142,7 @@ namespace ElroTor.Tests
 
         // The QR code as an image goes straight to the Daruma, after the receipt text queued before it
         [Fact]
-        public void J060_4_QrCodeEmImagemSaiDepoisDoTextoNaDaruma()
+        public void QrCodeEmImagemSaiDepoisDoTextoNaDaruma()
         {
             _configuracao.Impressora.ModeloImpressora = "DARUMA DR700";
             _configuracao.Impressora.ImprimeQrCodeNativo = false;
@@ -160,7 +160,7 @@ namespace ElroTor.Tests
         }
 
         [Fact]
-        public void J060_7_RetornoDoSatComErroTrazAMensagemDaTabelaEFicaNoLog()
+        public void RetornoDoSatComErroTrazAMensagemDaTabelaEFicaNoLog()
         {
             var venda = _ambiente.Vender(_configuracao);
             var outra = _ambiente.Vender(_configuracao);
@@ -177,7 +177,7 @@ namespace ElroTor.Tests
 
         // A wrong activation code gets a reply of the five header fields only
         [Fact]
-        public void J060_8_RespostaSoDeCabecalhoAoCodigoDeAtivacaoErrado()
+        public void RespostaSoDeCabecalhoAoCodigoDeAtivacaoErrado()
         {
             var sat = new SatGenerico(AmbienteSat.Dll);
 

@@ -154,7 +154,7 @@ namespace EmissorEletronico.Tests
             return n;
         }
 
-        // J-017-1: the note's data validated (Validar): a recipient without CPF/CNPJ is refused
+        // The note's data validated (Validar): a recipient without CPF/CNPJ is refused
         [Fact]
         public void ValidacaoRecusaNotaSemDocumentoDoDestinatario()
         {
@@ -166,7 +166,7 @@ namespace EmissorEletronico.Tests
             Assert.Contains(resultado.Erros, e => e.Modulo == ModuloNFeEnum.Destinatario && e.Campo == CamposNFeEnum.CPF_CNPJ && e.Descricao == "Campo obrigatório.");
         }
 
-        // J-017-2: the NFC-e XML 3.10 written with its access key and numeric code
+        // The NFC-e XML 3.10 written with its access key and numeric code
         [Fact]
         public void XmlGeradoTemChaveComDigitoVerificadorCerto()
         {
@@ -183,7 +183,7 @@ namespace EmissorEletronico.Tests
             Assert.Equal(chave.Substring(35, 8), xml.SelectSingleNode("//n:ide/n:cNF", ns).InnerText);
         }
 
-        // J-017-3: the XML signed (SignXML) with the certificate picked by name from the store
+        // The XML signed (SignXML) with the certificate picked by name from the store
         [Fact]
         public void XmlAssinadoConfereComOCertificadoEFalhaDepoisDeAlterado()
         {
@@ -204,7 +204,7 @@ namespace EmissorEletronico.Tests
             }
         }
 
-        // J-017-4: an NFC-e and its cancel sent through FiscalManager, SEFAZ's answers waited for
+        // An NFC-e and its cancel sent through FiscalManager, SEFAZ's answers waited for
         [Fact]
         public void NFCeEnviadaAoFiscalManagerVoltaAutorizadaECancelada()
         {
@@ -245,7 +245,7 @@ namespace EmissorEletronico.Tests
             }
         }
 
-        // J-017-5: the event and query XMLs (consSitNFe, downloadNFe, envEvento)
+        // The event and query XMLs (consSitNFe, downloadNFe, envEvento)
         [Fact]
         public void XmlsDeEventoEConsulta()
         {
@@ -269,7 +269,7 @@ namespace EmissorEletronico.Tests
             Assert.Equal("Ciencia da Operacao", lote.GetElementsByTagName("descEvento")[0].InnerText);
         }
 
-        // J-017-6: an NFC-e cancel written in the BNC layout (.BNC, cp1252)
+        // An NFC-e cancel written in the BNC layout (.BNC, cp1252)
         [Fact]
         public void CancelamentoNoLayoutBNC()
         {
@@ -287,7 +287,7 @@ namespace EmissorEletronico.Tests
             Assert.Empty(Directory.GetFiles(Path.Combine(pasta, "Temp")));
         }
 
-        // J-017-7: the SEFAZ SOAP proxies (NfeConsulta2, NfeDownloadNF, RecepcaoEvento)
+        // The SEFAZ SOAP proxies (NfeConsulta2, NfeDownloadNF, RecepcaoEvento)
         [Fact]
         public void ServicosDaSefazConsultamBaixamERegistramEvento()
         {
@@ -336,7 +336,7 @@ namespace EmissorEletronico.Tests
             }
         }
 
-        // J-017-8: surcharge and discount prorated over the items
+        // Surcharge and discount prorated over the items
         [Fact]
         public void RateioDeAcrescimoEDescontoSomaOTotal()
         {

@@ -29,7 +29,7 @@ namespace EncerraWindows.Tests
 
     public class EncerraWindowsTests
     {
-        // J-026-1: at the end of the installation "Deseja reiniciar o windows agora?" answered Yes:
+        // At the end of the installation "Deseja reiniciar o windows agora?" answered Yes:
         // the program takes the shutdown privilege and asks Windows to restart (the user32
         // stand-in keeps the request in ExitWindowsEx.log), then ends
         [Fact]

@@ -17,8 +17,8 @@ Public Class EnvioTests
         Return Path.Combine(Ambiente.Pasta, caminho)
     End Function
 
-    ' J-012-24: the upload through the library's ClassesInternet FTP (UploadArquivoFTP, ValidaFileOK)
-    ' J-018-1: a pending zip reaches the licence's folder on the FTP and moves to Enviados
+    ' The upload through the library's ClassesInternet FTP (UploadArquivoFTP, ValidaFileOK)
+    ' A pending zip reaches the licence's folder on the FTP and moves to Enviados
     <Fact>
     Public Sub FechamentoPendenteVaiAoFtpEPassaAEnviados()
         ' the head office's server keeps the stores' folders under database/
@@ -45,8 +45,8 @@ Public Class EnvioTests
         End Try
     End Sub
 
-    ' J-012-25: the library's SOAP client of the franchise sales service (ReportDailySales, through CaixaEnviaDayXML)
-    ' J-018-2: the day's sales (sales count and total from [Produto]) go as XML to the franchise
+    ' The library's SOAP client of the franchise sales service (ReportDailySales, through CaixaEnviaDayXML)
+    ' The day's sales (sales count and total from [Produto]) go as XML to the franchise
     ' sales service stand-in, which keeps the report; the day is recorded as sent
     <Fact>
     Public Sub VendasDoDiaVaoAoServicoDaFranquia()

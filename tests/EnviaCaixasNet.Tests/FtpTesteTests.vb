@@ -15,7 +15,7 @@ Public Class FtpTesteTests
         Return Path.Combine(Ambiente.Pasta, caminho)
     End Function
 
-    ' J-018-3: "FTP Envia" (Button2) sends its fixed test closing to the test store's folder of the
+    ' "FTP Envia" (Button2) sends its fixed test closing to the test store's folder of the
     ' FTP and says so; "FTP Recebe" (Button1) takes every zip of the folder it names into C:\ and
     ' off the server, and says so
     <Fact>

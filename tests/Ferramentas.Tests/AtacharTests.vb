@@ -3,7 +3,7 @@ Imports Xunit
 
 Partial Public Class FerramentasTests
 
-    ' J-019-1: Manutenção › Desatachar takes the database (here one of the tests' own, whose files
+    ' Manutenção › Desatachar takes the database (here one of the tests' own, whose files
     ' stand as C:\Ms\MisterChefNet\Dados\MISTERCHEFNET.MDF and its log) and the photo database off
     ' the server and keeps a copy of the database's files in Dados\Backup\<time>; Atachar brings
     ' both back from those files, with their rows

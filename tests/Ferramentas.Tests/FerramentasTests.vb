@@ -23,7 +23,7 @@ Public Class FerramentasTests
         ClasseFuncoesGerais.ConfigLoja = Loja
     End Sub
 
-    ' J-019-3: Banco de Dados › Zerar Estoque zeroes the store's stock
+    ' Banco de Dados › Zerar Estoque zeroes the store's stock
     <Fact>
     Public Sub ZerarEstoqueZeraALoja()
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Loja] = " & Loja & "; " &
@@ -38,7 +38,7 @@ Public Class FerramentasTests
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Loja] = " & Loja)
     End Sub
 
-    ' J-019-20: Importar › Excel › Produtos › Importar Planilha reads the [Estoque] sheet through
+    ' Importar › Excel › Produtos › Importar Planilha reads the [Estoque] sheet through
     ' Excel; a row it refuses (no product name) rolls the whole import back, so the
     ' products it deleted at the start are still there (the import replaces every product, group
     ' and unit, so it runs on the DRAVEDEX copy of the schema)
@@ -64,7 +64,7 @@ Public Class FerramentasTests
         End Try
     End Sub
 
-    ' J-019-20: Importar Planilha puts each product row of the sheet into [Estoque], every value
+    ' Importar Planilha puts each product row of the sheet into [Estoque], every value
     ' in its field (the procedure's later fields too: purchase tax, pocket text), and rebuilds the
     ' groups and units from them
     <Fact>
@@ -94,7 +94,7 @@ Public Class FerramentasTests
         End Try
     End Sub
 
-    ' J-019-20: a workbook without the [Estoque] sheet is refused before anything is imported
+    ' A workbook without the [Estoque] sheet is refused before anything is imported
     <Fact>
     Public Sub PlanilhaSemAbaEstoqueRecusada()
         Dim arquivo = Path.Combine(Ambiente.Pasta, "Outra.xlsx")
@@ -111,7 +111,7 @@ Public Class FerramentasTests
         End Try
     End Sub
 
-    ' J-019-21: Úteis › Encerra Aplicativos ends the processes of the named program
+    ' Úteis › Encerra Aplicativos ends the processes of the named program
     <Fact>
     Public Sub EncerraAplicativosFechaOProcesso()
         ' a program of the tests' own name, so that no other process of the machine is ended
@@ -126,7 +126,7 @@ Public Class FerramentasTests
         End Using
     End Sub
 
-    ' J-019-21: Telas › Produtos › Bloquear / Desbloquear set the product screen's lock flag
+    ' Telas › Produtos › Bloquear / Desbloquear set the product screen's lock flag
     <Fact>
     Public Sub BloqueioDaTelaDeProdutos()
         Using tela = NovaTela()
@@ -137,7 +137,7 @@ Public Class FerramentasTests
         End Using
     End Sub
 
-    ' J-019-10: Ajustar Produtos Peltebex gives the store's products the Peltebex tax set for it
+    ' Ajustar Produtos Peltebex gives the store's products the Peltebex tax set for it
     <Fact>
     Public Sub ProdutosPeltebexRecebemOImpostoDaLoja()
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Loja] = " & Loja & "; DELETE FROM [ConfiguracaoImpostoWelsaren] WHERE [CodigoLoja] = " & Loja & "; " &
@@ -153,7 +153,7 @@ Public Class FerramentasTests
         End Try
     End Sub
 
-    ' J-019-16: the NFC-e keystore generator finds the private key's alias in the A1 certificate
+    ' The NFC-e keystore generator finds the private key's alias in the A1 certificate
     <Fact>
     Public Sub AliasDoCertificadoA1()
         Dim pfx = Path.Combine(Ambiente.Pasta, "certificado.pfx")
@@ -163,7 +163,7 @@ Public Class FerramentasTests
         Assert.Equal("loja991", New GeradorJKS().ObterAliasPFX(pfx, "1234"))
     End Sub
 
-    ' J-019-19: ECF › Checar Venda Bruta › Ativar / Desativar switch the gross-sales check
+    ' ECF › Checar Venda Bruta › Ativar / Desativar switch the gross-sales check
     <Fact>
     Public Sub ChecagemDeVendaBrutaLigaEDesliga()
         Dim antes = Ambiente.Consulta("SELECT [Checar Venda Bruta] FROM [Configurações Periféricos]").Rows(0)(0)
@@ -179,7 +179,7 @@ Public Class FerramentasTests
         End Try
     End Sub
 
-    ' J-019-4: Banco de Dados › Zerar Controle de Abertura empties the till-opening control (on the
+    ' Banco de Dados › Zerar Controle de Abertura empties the till-opening control (on the
     ' DRAVEDEX copy, as it clears the whole table)
     <Fact>
     Public Sub ZerarControleDeAbertura()
@@ -197,7 +197,7 @@ Public Class FerramentasTests
         End Try
     End Sub
 
-    ' J-019-17: NFC-e › Alterar Ambiente writes the chosen settings into FiscalManager's
+    ' NFC-e › Alterar Ambiente writes the chosen settings into FiscalManager's
     ' properties (changing the line it has, adding the one it lacks) and marks the NFC-e
     ' environment as homologation in [NFe]
     <Fact>
@@ -217,7 +217,7 @@ Public Class FerramentasTests
         End Try
     End Sub
 
-    ' J-019-9: Vincula Planos de Contas links the account a product names second to the one it
+    ' Vincula Planos de Contas links the account a product names second to the one it
     ' names first
     <Fact>
     Public Sub PlanosDeContasVinculados()
@@ -235,7 +235,7 @@ Public Class FerramentasTests
         End Try
     End Sub
 
-    ' J-019-6: Alterar Taxa de Entrega gives every client the fee typed in the value screen (on the
+    ' Alterar Taxa de Entrega gives every client the fee typed in the value screen (on the
     ' DRAVEDEX copy, as it changes every client)
     <Fact>
     Public Sub TaxaDeEntregaDeTodosOsClientes()
@@ -264,7 +264,7 @@ Public Class FerramentasTests
         End Try
     End Sub
 
-    ' J-019-15: Peltebex › Configurar Imposto records the tax of the chosen store
+    ' Peltebex › Configurar Imposto records the tax of the chosen store
     <Fact>
     Public Sub ImpostoPeltebexDaLojaGravado()
         Ambiente.Consulta("DELETE FROM [ConfiguracaoImpostoWelsaren] WHERE [CodigoLoja] = " & Loja & "; DELETE FROM [Lojas] WHERE [Código Loja] = " & Loja & "; " &
@@ -283,9 +283,9 @@ Public Class FerramentasTests
         End Try
     End Sub
 
-    ' J-019-18: ECF › Ajustar Horário de Verão › Pririro (the Bematech printer) switches the
+    ' ECF › Ajustar Horário de Verão › Pririro (the Bematech printer) switches the
     ' printer's daylight-saving flag (fiscal flag 4) each time it is run
-    ' J-063-16 (its ECF half): the ECF library's AlteraHoraVeraoECF on the Bematech stand-in
+    ' The ECF library's AlteraHoraVeraoECF on the Bematech stand-in
     <Fact>
     Public Sub HorarioDeVeraoNoECFBematech()
         Dim flags = Function() If(File.Exists("BemaFI32.ecf"), CInt(File.ReadAllText("BemaFI32.ecf").Split(" "c)(13)), 0)
@@ -302,7 +302,7 @@ Public Class FerramentasTests
         End Using
     End Sub
 
-    ' J-019-13: Suporte › Visita Mensal Master opens the technician's login through the
+    ' Suporte › Visita Mensal Master opens the technician's login through the
     ' consultasmaster service (the address misterchefnet.ini gives): it shows the support
     ' database's version, and a password that database's user does not have is refused
     <Fact>

@@ -3,7 +3,7 @@ Imports Xunit
 
 Partial Public Class FerramentasTests
 
-    ' J-019-20: Importar › Excel › Produtos › Baixar Planilha downloads the blank product sheet from
+    ' Importar › Excel › Produtos › Baixar Planilha downloads the blank product sheet from
     ' the supplier's FTP site (www.fornecedor.example, the FTP stand-in on this machine) into C:\Ms,
     ' and its message names the folder
     <Fact>

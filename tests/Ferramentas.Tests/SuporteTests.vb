@@ -37,7 +37,7 @@ Partial Public Class FerramentasTests
         Return pasta
     End Function
 
-    ' J-019-12: Suporte › Copiar Banco attaches a database Suporte from the shipped blank database
+    ' Suporte › Copiar Banco attaches a database Suporte from the shipped blank database
     ' (Dados\Original), fills it with the checked tables of the database in use, detaches it and zips
     ' its files with the INI files into Dados\Suporte\BancoSuporte.zip
     <Fact>
@@ -73,7 +73,7 @@ Partial Public Class FerramentasTests
             Consulta("master", "DROP DATABASE IF EXISTS [" & banco & "]; DROP DATABASE IF EXISTS [Suporte]")
         End Try
     End Sub
-    ' J-019-14: Suporte › Trocar Banco puts the MISTERCHEFNET.MDF chosen in the file dialog (and its
+    ' Suporte › Trocar Banco puts the MISTERCHEFNET.MDF chosen in the file dialog (and its
     ' log beside it) in place of the database in use: a backup, the database detached, the chosen
     ' files copied as Dados\MISTERCHEFNET.MDF and attached, then Uteis\Bdnet.exe run and waited on
     <Fact>

@@ -5,7 +5,7 @@ Imports Xunit
 
 Public Class ConexaoLocalTests
 
-    ' J-040-4: on the PC that is its own local server, a local database that is not on the server
+    ' On the PC that is its own local server, a local database that is not on the server
     ' is attached from C:\Ms\MisterChefNet\Dados\MISTERCHEFNET.MDF (here the files a database of the
     ' tests' own left on its detach) and the connection test passes, the rows back
     <Fact>

@@ -4,7 +4,7 @@ Imports Xunit
 Public Class FidelidadeTests
 
     <Fact>
-    Public Sub J040_2_PontosDoCliente()
+    Public Sub PontosDoCliente()
         Ambiente.Prepara()
         Dim codigo As String = Ambiente.Consulta("INSERT INTO [Clientes] ([Pontos]) VALUES ('150'); SELECT MAX([Código]) FROM [Clientes]").Rows(0)(0).ToString()
         Dim bd As New Fidelidade.LoyaltyDatabase

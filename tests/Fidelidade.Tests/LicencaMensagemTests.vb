@@ -4,7 +4,7 @@ Imports Xunit
 
 Public Class LicencaMensagemTests
 
-    ' J-040-1: the loyalty licence check (AtribuiLicenca) refuses a record whose disk key is not
+    ' The loyalty licence check (AtribuiLicenca) refuses a record whose disk key is not
     ' this machine's, and builds no loyalty database connection. The connection it builds from the
     ' record or [Configurações Fidelidade] lies past the check, which no test passes (no licence is
     ' made here).
@@ -19,7 +19,7 @@ Public Class LicencaMensagemTests
         Assert.True(String.IsNullOrEmpty(bd.ConexaoBD))
     End Sub
 
-    ' J-040-3: the loyalty's own message box, as the payment screen shows its results: the text and
+    ' The loyalty's own message box, as the payment screen shows its results: the text and
     ' title, the OK button only for an information, and the answer of the button clicked
     <Fact>
     Public Sub MensagemMostraOkERetornaResposta()

@@ -5,7 +5,7 @@ Imports Xunit
 Public Class PerifericosTests
 
     <Fact>
-    Public Sub J059_1_GavetaAbertaPeloControleSerial()
+    Public Sub GavetaAbertaPeloControleSerial()
         Ambiente.Prepara()
         ' no Modelo under [IMPRESSORA CAIXA]: the drawer goes through the serial I/O control
         File.WriteAllText("C:/Ms/SelleRioNet/sellerionet.ini", "[GERENCIADOR IMPRESSAO]" & vbCrLf & "VelocidadeSerial=9600" & vbCrLf)
@@ -13,17 +13,17 @@ Public Class PerifericosTests
     End Sub
 
     <Fact>
-    Public Sub J059_4_ImpressoraLptRespondeAoEsc()
+    Public Sub ImpressoraLptRespondeAoEsc()
         Ambiente.Prepara()
         Assert.Null(GalreVia.ImpressoraLPT.Verifica_Status_Impressora("LPT1"))
         Assert.Equal(Chr(27), File.ReadAllText("LPT1"))
         Assert.Equal("Problemas com a impressora.", GalreVia.ImpressoraLPT.Verifica_Status_Impressora("LPT9/nao/existe"))
     End Sub
 
-    ' J-059-2 with J-059-5's serial read (HardwareCommunicator.ReadHardware): the scale of the
+    ' Through the serial read (HardwareCommunicator.ReadHardware): the scale of the
     ' settings (port, speed, protocol) asked for its weight answers 1250 g, read as 1,25
     <Fact>
-    Public Sub J059_2_PesoLidoDaBalanca()
+    Public Sub PesoLidoDaBalanca()
         Ambiente.Prepara()
         Using balanca = Dispositivo("balanca", "COM7", "1250")
             Config.Config_Balanca_Porta = "COM7"
@@ -34,10 +34,10 @@ Public Class PerifericosTests
         End Using
     End Sub
 
-    ' J-059-3 with J-059-5's serial write (HardwareCommunicator.WriteOnHardware): the display of
+    ' Through the serial write (HardwareCommunicator.WriteOnHardware): the display of
     ' the settings (a Gradual on COM8) is cleared and shows the two lines after its own commands
     <Fact>
-    Public Sub J059_3_DisplayDoClienteRecebeAsLinhas()
+    Public Sub DisplayDoClienteRecebeAsLinhas()
         Ambiente.Prepara()
         Dim tela = Path.Combine(Ambiente.Pasta, "display.txt")
         File.Delete(tela)

@@ -34,7 +34,7 @@ Public Class RelatoriosTests
         If botao IsNot Nothing Then botao.PerformClick() Else caixa.Close()
     End Sub
 
-    ' J-045-1: a new report typed in the builder is saved (its quotes as "|", as Meus Relatórios reads it back)
+    ' A new report typed in the builder is saved (its quotes as "|", as Meus Relatórios reads it back)
     <Fact>
     Public Sub ConstrutorGravaNovoRelatorio()
         ' the builder is the master user's (9999) only
@@ -113,7 +113,7 @@ Public Class RelatoriosTests
         Assembly045.GetType("GeradorDeRelatorios.Modulo").GetField(nome).SetValue(Nothing, valor)
     End Sub
 
-    ' J-045-2: pick the report, type its parameter, run it: the viewer shows the seeded rows
+    ' Pick the report, type its parameter, run it: the viewer shows the seeded rows
     <Fact>
     Public Sub RelatorioComParametroMostraAsLinhas()
         ' the operator 054 passes on its command line (FRM_GR_MenuPrincipal.ExcutaNormal)
@@ -186,7 +186,7 @@ Public Class RelatoriosTests
         Assert.Equal("Loja 9902", subtitulo)
     End Sub
 
-    ' J-045-4: the operator's password: a wrong one is refused, the right one lets the operator in
+    ' The operator's password: a wrong one is refused, the right one lets the operator in
     <Fact>
     Public Sub SenhaDoOperadorConfere()
         Dim anterior = Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 1").Rows(0)(0)

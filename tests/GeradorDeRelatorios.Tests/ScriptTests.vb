@@ -10,7 +10,7 @@ Public Class ScriptTests
         Assert.True((New ClasseFuncoesGerais).ConfiguracaoTeltaBex(False, False))
     End Sub
 
-    ' J-045-3: run twice on a database that already holds them, the script recreates the report
+    ' Run twice on a database that already holds them, the script recreates the report
     ' procedures, which then save and read a report, and leaves the screen right once
     <Fact>
     Public Sub EsquemaDosRelatoriosRecriado()

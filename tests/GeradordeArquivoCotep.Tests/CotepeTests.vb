@@ -15,8 +15,8 @@ Public Class CotepeTests
         Ambiente.Prepara()
     End Sub
 
-    ' J-030-2: a two-day period gives one file a day, listed with its date
-    ' J-063-13: each day's file is the ECF library's CotepeArquivoECF (Bematech CAT-52) on the stand-in
+    ' A two-day period gives one file a day, listed with its date
+    ' Each day's file is the ECF library's CotepeArquivoECF (Bematech CAT-52) on the stand-in
     <Fact>
     Public Sub ArquivosDoPeriodoGeradosEListados()
         Config.Config_Perifericos_Modelo_ECF = "BEMATECH MP2000" ' the ECF model the settings load leaves

@@ -8,7 +8,7 @@ Imports Xunit
 ''' </summary>
 Public Class MarcaEcfTests
 
-    ' J-030-1: a BEMATECH MP20 in the peripherals' settings ([Configurações Periféricos].[Modelo
+    ' A BEMATECH MP20 in the peripherals' settings ([Configurações Periféricos].[Modelo
     ' ECF]) opens the Bematech screen, the one the models of that brand share, and leaves the model
     ' as the settings hold it
     <Fact>

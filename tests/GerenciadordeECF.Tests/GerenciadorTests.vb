@@ -16,7 +16,7 @@ Public Class GerenciadorTests
         Ambiente.Prepara()
     End Sub
 
-    ' J-044-3: a licence record whose disk key is not this machine's is refused, and no G-ECF
+    ' A licence record whose disk key is not this machine's is refused, and no G-ECF
     ' licence is taken from it
     <Fact>
     Public Sub LicencaDeOutraMaquinaRecusada()
@@ -46,8 +46,8 @@ Public Class GerenciadorTests
             Ambiente.Consulta("DELETE FROM [G-ECF Comandos] WHERE [Nsu] = 9044")
         End Try
     End Sub
-    ' J-012-16: the sale queued for the G-ECF by the library (GravaBancoGECF)
-    ' J-044-1: a counter sale the till queues for the G-ECF manager (GravaBancoGECF, command 0001,
+    ' The sale queued for the G-ECF by the library (GravaBancoGECF)
+    ' A counter sale the till queues for the G-ECF manager (GravaBancoGECF, command 0001,
     ' its items from [Movimentação]) is what the manager's loop takes for this PC: the command, the
     ' payment and the item as GECF_BLL reads them before it prints
     <Fact>
@@ -74,7 +74,7 @@ Public Class GerenciadorTests
             Assert.Equal(2D, item.Quantidade)
             Assert.Equal(6.5D, item.Preco)
 
-            ' J-010-1: the manager prints it (GECF_BLL.ImprimirVenda, EcfBLL.Vender) on the ACBr
+            ' The manager prints it (GECF_BLL.ImprimirVenda, EcfBLL.Vender) on the ACBr
             ' printer, behind the ECF's auxiliary file and number as the start-up checks leave them
             ' and the state the licence record names
             ClassesMisterChefNet.Configuracoes.Config.ConfigEstado = "SP"
@@ -94,7 +94,7 @@ Public Class GerenciadorTests
         End Try
     End Sub
 
-    ' J-012-16 and 044's queue: commands other than sales that a till queues for the manager
+    ' And 044's queue: commands other than sales that a till queues for the manager
     ' (GravaBancoGECF) are carried out by the main window's loop on its own ECF, the Bematech
     ' restaurant printer's stand-in: a table transfer (0012) is printed with the tables the till
     ' queued and ends in [G-ECF Realizados] with the ECF's COO; a management report (0002) goes
@@ -139,7 +139,7 @@ Public Class GerenciadorTests
         End Try
     End Sub
 
-    ' J-044-2: the settings screen saves the printer's model, port and serial and the drawer's model
+    ' The settings screen saves the printer's model, port and serial and the drawer's model
     ' (GECF_Update_Configuracao, the question answered Yes), and the manager reads them back
     <Fact>
     Public Sub ConfiguracaoGravadaERelida()

@@ -21,7 +21,7 @@ Public Class ImpressaoTests
         Return CBool(modulo.GetMethod("Imprime_Arquivo").Invoke(Nothing, {Nothing, porta, Nothing, rotulos(0), rotulos(1), rotulos(2), rotulos(3), rotulos(4), rotulos(5), rotulos(6), rotulos(7), New TextBox With {.Text = texto}}))
     End Function
 
-    ' J-046-1: a kitchen order the till queues for the kitchen printer (port LPT1, model MECAF 402,
+    ' A kitchen order the till queues for the kitchen printer (port LPT1, model MECAF 402,
     ' the INI's defaults) goes out on that port, header lines left out
     <Fact>
     Public Sub PedidoDaCozinhaSaiNaPortaDaImpressora()
@@ -46,8 +46,8 @@ Public Class ImpressaoTests
         Assert.False(ImprimeArquivo(New AxIOLib.AxIO, cabecalho & vbCrLf & "TEXTO" & vbCrLf & "999"))
     End Sub
 
-    ' J-012-20 (its printing part): the extract's print job spooled by the library's CupomFiscalSAT.GerarArquivoImpressao
-    ' J-046-2: the extract of a SAT sale, spooled by the till as CupomFiscalSAT writes it (the
+    ' The extract's print job spooled by the library's CupomFiscalSAT.GerarArquivoImpressao
+    ' The extract of a SAT sale, spooled by the till as CupomFiscalSAT writes it (the
     ' receipt printer's header and ***EXTRATO_VENDA with the authorised CF-e's XML), is printed from
     ' that XML on the receipt printer of the header (a Bematech on COM7: the MP2032 driver's file)
     <Fact>
@@ -79,7 +79,7 @@ Public Class ImpressaoTests
         Assert.Contains("QRCODE046", impresso)
     End Sub
 
-    ' J-046-4: the manager's test button (Button4) queues a test page of five lines for the printer
+    ' The manager's test button (Button4) queues a test page of five lines for the printer
     ' on LPT1 in the spool share of the computer typed as destination, and the spooler sends it to
     ' that port (the page keeps an older, shorter header: its lines fall in the fields of the
     ' present one, so only its last codes come out)

@@ -12,7 +12,7 @@ namespace ImportadorFechamentoCaixa.Tests
     // office's FTP stand-in, deleted there, unpacked and listed by store, register and number.
     public class ImportacaoFechamentoTests
     {
-        // J-047-1: a closing zip on the FTP is downloaded, removed there, unpacked and listed
+        // A closing zip on the FTP is downloaded, removed there, unpacked and listed
         [Fact]
         public void FechamentoDoFtpEBaixadoDescompactadoEListado()
         {

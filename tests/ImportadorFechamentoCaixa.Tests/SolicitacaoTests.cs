@@ -56,7 +56,7 @@ namespace ImportadorFechamentoCaixa.Tests
             return pasta;
         }
 
-        // J-047-3: imported in sequence, a store's closing No 7 when No 4 was the last received is
+        // Imported in sequence, a store's closing No 7 when No 4 was the last received is
         // held back, and the store is asked for Nos 5 and 6: a request file each, sent to the
         // store's Solicitacao folder of the register in the head office's FTP database folder
         [Fact]
@@ -95,7 +95,7 @@ namespace ImportadorFechamentoCaixa.Tests
             }
         }
 
-        // J-047-5: the window takes its interval (minutes) and AutoStart from the importer's INI,
+        // The window takes its interval (minutes) and AutoStart from the importer's INI,
         // and at the timer's tick it fetches the closings on the head office's FTP (the [FTP] site
         // of the settings) and lists them
         [Fact]

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' J-023-1: the PAF-ECF identification screen generates the application's MD5 list (Anexo III),
+''' The PAF-ECF identification screen generates the application's MD5 list (Anexo III),
 ''' keeps its hash in the PAF-ECF table and the auxiliary file, and shows the laudo, the company,
 ''' the version, the executable and the MD5 it reads back.
 ''' </summary>
@@ -13,7 +13,7 @@ Public Class InfosTests
         Ambiente.Prepara()
     End Sub
 
-    ' J-069-4: the list is made by ProcPAF's GeraMD5All, as the screen calls it
+    ' The list is made by ProcPAF's GeraMD5All, as the screen calls it
     <Fact>
     Public Sub TelaMostraOsDadosDoPafEGravaOMD5DaLista()
         ' the laudo file is read when Config is first used, so it is written before

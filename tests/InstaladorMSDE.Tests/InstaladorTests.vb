@@ -12,7 +12,7 @@ Public Class InstaladorTests
         Ambiente.Prepara()
     End Sub
 
-    ' J-031-1: the MSDE setup (C:\Ms\DraveDex\sql2ksp3\MSDE\Setup) is not on this machine, so
+    ' The MSDE setup (C:\Ms\DraveDex\sql2ksp3\MSDE\Setup) is not on this machine, so
     ' starting it fails before the button asks the user to wait for the installation
     <Fact>
     Public Sub InstalaMSDESemOSetupFalhaAntesDoAviso()
@@ -25,7 +25,7 @@ Public Class InstaladorTests
         Assert.DoesNotContain(mensagens, Function(m) m.Contains("Aguarde"))
     End Sub
 
-    ' J-031-2: the shipped DRAVEDEX files are not on this machine and DRAVEDEX is already on the
+    ' The shipped DRAVEDEX files are not on this machine and DRAVEDEX is already on the
     ' server, so the attach fails and the button shows the server's error instead of "ATACHADO !"
     <Fact>
     Public Sub AtachaBDMostraOErroDoServidor()

@@ -10,7 +10,7 @@ namespace IntegracaoiRestaurante.Tests
     {
         static T Campo<T>(object dono, string nome) => (T)dono.GetType().GetField(nome, BindingFlags.Instance | BindingFlags.NonPublic).GetValue(dono);
 
-        // J-048-1: the form shows the INI's interval (the default 5 when none is written) and F2 Alterar writes the new one
+        // The form shows the INI's interval (the default 5 when none is written) and F2 Alterar writes the new one
         [Fact]
         public void Intervalo_LidoEGravadoNoIni()
         {

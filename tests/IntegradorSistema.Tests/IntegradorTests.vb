@@ -74,7 +74,7 @@ Public Class IntegradorTests
         Return File.ReadAllText(caminho)
     End Function
 
-    ' J-050-2: Microsiga, model 1: the seeded sale's line (coupon, day, product, price, quantity, waiter)
+    ' Microsiga, model 1: the seeded sale's line (coupon, day, product, price, quantity, waiter)
     <Fact>
     Public Sub Microsiga_GravaVendaDoPeriodo()
         Formulario()
@@ -88,7 +88,7 @@ Public Class IntegradorTests
         Assert.Contains("000002.000", linha)
     End Sub
 
-    ' J-050-1: Mega: the store's receivable for the day's closing of a payment type Mega knows
+    ' Mega: the store's receivable for the day's closing of a payment type Mega knows
     <Fact>
     Public Sub Mega_GravaReceberDoPeriodo()
         Formulario()
@@ -100,7 +100,7 @@ Public Class IntegradorTests
         Assert.Contains("!CC5;107003;1;", texto)
     End Sub
 
-    ' J-050-3: Fortes is offered but not available
+    ' Fortes is offered but not available
     <Fact>
     Public Sub Fortes_NaoDisponivel()
         Formulario()

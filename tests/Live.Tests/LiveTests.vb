@@ -37,7 +37,7 @@ Public Class LiveTests
         Return f
     End Function
 
-    ' J-052-1: a receipt listed in [Table Live] goes to Live with its sale's tables; once Live holds it, it leaves the list
+    ' A receipt listed in [Table Live] goes to Live with its sale's tables; once Live holds it, it leaves the list
     <Fact>
     Public Sub CicloEnviaCupomAoLive()
         Ambiente.Consulta("DELETE FROM [Table Live]; DELETE FROM [Live Status]; DELETE FROM [Caixa] WHERE [Nº Cupom] = 90521; DELETE FROM [Produto] WHERE [Nº Cupom] = 90521; " &
@@ -74,7 +74,7 @@ Public Class LiveTests
         End Try
     End Sub
 
-    ' J-052-2: the tray menu's Reenviar answers that resending is not available
+    ' The tray menu's Reenviar answers that resending is not available
     <Fact>
     Public Sub ReenviarPelaBandeja()
         Dim f = Tela()

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' J-037-1: the Conecta portal opens in an Internet Explorer window; with a user and a password
+''' The Conecta portal opens in an Internet Explorer window; with a user and a password
 ''' it asks the portal for a session token and opens the user's profile page with it. The portal
 ''' is its stand-in on this machine, reached as the HTTP proxy (the setting a run points at it).
 ''' </summary>

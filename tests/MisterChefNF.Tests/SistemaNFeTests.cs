@@ -37,7 +37,7 @@ namespace MisterChefNF.Tests
             Chama(sistema, "configurarTelasRetaguarda");
         }
 
-        // J-058-1: the host's screens are joined for the NF-e screens
+        // The host's screens are joined for the NF-e screens
         [Fact]
         public void Inicio_LojaCadastradaETelasDoHost()
         {
@@ -45,7 +45,7 @@ namespace MisterChefNF.Tests
             Assert.NotNull(SessionMisterChef.TelasRetaguarda);
         }
 
-        // J-058-2: the NF-e screen's payment (frmNF's efetuarRecebimento) through the issuer's
+        // The NF-e screen's payment (frmNF's efetuarRecebimento) through the issuer's
         // wiring opens the till's payment screen on the note's total; paid in cash and confirmed
         // (F2), the payments come back to the note with the cash paid
         [Fact]

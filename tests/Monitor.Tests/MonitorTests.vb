@@ -66,7 +66,7 @@ Public Class MonitorTests
         Return CInt(Ambiente.Consulta("SELECT MAX([Contador Unico]) FROM [Monitor] WHERE [Local Impressão] = '" & Ponto & "'").Rows(0)(0))
     End Function
 
-    ' J-064-1: an item in [Monitor] shows in a slot; each touch counts a unit, the last one finishes it
+    ' An item in [Monitor] shows in a slot; each touch counts a unit, the last one finishes it
     <Fact>
     Public Sub ItemAparecenoPainelEEntregaAtualiza()
         Dim contador = Item(2)
@@ -92,7 +92,7 @@ Public Class MonitorTests
         End Try
     End Sub
 
-    ' J-064-1 "Restaurar Último": the last finished item comes back to its slot
+    ' "Restaurar Último": the last finished item comes back to its slot
     <Fact>
     Public Sub RestauraUltimoItemFinalizado()
         Dim contador = Item(1)
@@ -118,7 +118,7 @@ Public Class MonitorTests
         End Try
     End Sub
 
-    ' J-064-2: the KDS bridge writes an order's items for the outside KDS software
+    ' The KDS bridge writes an order's items for the outside KDS software
     ' (orderinfo\<order>.xml in its folder) and marks them sent with the order's number
     <Fact>
     Public Sub PonteKdsGravaOPedidoEmXml()
@@ -155,7 +155,7 @@ Public Class MonitorTests
         End Try
     End Sub
 
-    ' J-064-3: in kitchen mode (INI [Monitor] SnackControl=1) the monitor sends each of the production point's
+    ' In kitchen mode (INI [Monitor] SnackControl=1) the monitor sends each of the production point's
     ' items to its kitchen's display (PSNCICZ4: product, note, quantity, the kitchen the point is
     ' assigned to, the till, the order and the item's place) and takes it off the monitor
     <Fact>
@@ -199,7 +199,7 @@ Public Class MonitorTests
         End Try
     End Sub
 
-    ' J-064-4: the operator's password: a wrong one is refused, the right one lets the operator in
+    ' The operator's password: a wrong one is refused, the right one lets the operator in
     <Fact>
     Public Sub SenhaDoOperadorConfere()
         Dim anterior = Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 1").Rows(0)(0)

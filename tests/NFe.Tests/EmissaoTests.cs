@@ -81,7 +81,7 @@ namespace NFe.Tests
             }
         }
 
-        // J-065-3: the recipient is picked from the clients found by name (Clientes_Destinatario_Carrega_Grade).
+        // The recipient is picked from the clients found by name (Clientes_Destinatario_Carrega_Grade).
         [Fact]
         public void SelecionarDestinatario()
         {
@@ -93,7 +93,7 @@ namespace NFe.Tests
             Assert.Equal(3550308, form.ClienteSelecionado.Endereco.MunicipioNumeroIBGE);
         }
 
-        // J-065-2 (with J-065-4): a note of the seeded type for the seeded client and product,
+        // A note of the seeded type for the seeded client and product,
         // issued from the screen: its items are saved, its XML signed in the outgoing folder, and
         // the store's number advanced.
         [Fact]
@@ -124,7 +124,7 @@ namespace NFe.Tests
             }
         }
 
-        // J-065-6: coupon 93050 of 5 March 2024 (the till's log holds its item of the seeded product)
+        // Coupon 93050 of 5 March 2024 (the till's log holds its item of the seeded product)
         // is referenced from the referenced-documents tab: the coupon's item comes to the note's
         // products with the product's data and the coupon's quantity and value.
         [Fact]

@@ -13,7 +13,7 @@ namespace NFe.Tests
     {
         public NFeTests() { Ambiente.Prepara(); }
 
-        // J-065-1: a note without recipient, items or data is not valid, and says what it lacks.
+        // A note without recipient, items or data is not valid, and says what it lacks.
         [Fact]
         public void ValidarNotaSemDados()
         {
@@ -22,7 +22,7 @@ namespace NFe.Tests
             Assert.NotEmpty(validacao.Erros);
         }
 
-        // J-065-5 with J-065-7: a model 01 note issued by a supplier picked from the host's list
+        // A model 01 note issued by a supplier picked from the host's list
         // (the host's screen raised through TelasTalraRel) is referenced.
         [Fact]
         public void ReferenciarNotaFiscalModelo01()
@@ -57,7 +57,7 @@ namespace NFe.Tests
             }
         }
 
-        // J-065-8: the extra change goes into the till as a supply, printed on the cashier's printer
+        // The extra change goes into the till as a supply, printed on the cashier's printer
         // (the spool file the print service reads); no value, no supply.
         [Fact]
         public void TrocoExtra()

@@ -58,7 +58,7 @@ namespace PedidosOnline.Tests
             }
         }
 
-        // J-062-2 with J-068-3: the hub pushes a delivery order; it is entered and answered
+        // The hub pushes a delivery order; it is entered and answered
         [Fact]
         public void EnviarPedido_PedidoDeliveryNaMovimentacaoEResultadoDevolvido()
         {
@@ -105,7 +105,7 @@ namespace PedidosOnline.Tests
             }
         }
 
-        // J-062-2 with J-068-5: the hub asks the store's status; it answers Online
+        // The hub asks the store's status; it answers Online
         [Fact]
         public void ConsultarStatusLoja_RespondeOnline()
         {
@@ -114,7 +114,7 @@ namespace PedidosOnline.Tests
             Assert.True((bool)input["Resultado"]["Online"], input.ToString());
         }
 
-        // J-062-2: without Licenca_PedidoOnline (no licence record here) the service stops before it connects
+        // Without Licenca_PedidoOnline (no licence record here) the service stops before it connects
         [Fact]
         public void Inicio_SemLicencaNaoConecta()
         {
@@ -134,7 +134,7 @@ namespace PedidosOnline.Tests
             }
         }
 
-        // J-062-2 with J-068-1: the hub asks the menu changed since a moment; the product changed since is sent
+        // The hub asks the menu changed since a moment; the product changed since is sent
         [Fact]
         public void ObterCardapio_ProdutosAlteradosDesdeAData()
         {
@@ -154,7 +154,7 @@ namespace PedidosOnline.Tests
             }
         }
 
-        // J-062-2 with J-068-2: the hub asks for the store's employees; each comes with its code and name
+        // The hub asks for the store's employees; each comes with its code and name
         [Fact]
         public void ObterFuncionarios_FuncionariosDaLoja()
         {
@@ -172,7 +172,7 @@ namespace PedidosOnline.Tests
             }
         }
 
-        // J-062-2 with J-068-4: the hub asks the status of a delivery order by its external code;
+        // The hub asks the status of a delivery order by its external code;
         // one the store received answers Recepcionado, an unknown one NaoEncontrado
         [Fact]
         public void ConsultarStatusPedido_PeloCodigoExterno()
@@ -194,7 +194,7 @@ namespace PedidosOnline.Tests
             }
         }
 
-        // J-062-2 with J-068-6: the hub pushes a self-service order for a table; its items go on
+        // The hub pushes a self-service order for a table; its items go on
         // the table and through the production printing
         [Fact]
         public void EnviarPedidoMesa_ItensNaMesaEPassamPelaProducao()
@@ -237,7 +237,7 @@ namespace PedidosOnline.Tests
             }
         }
 
-        // J-062-2 with J-068-7: the hub's table queries: a table's items and total, the open tables,
+        // The hub's table queries: a table's items and total, the open tables,
         // the items moved from one table to another and a table's cancelled items
         [Fact]
         public void ConsultasDeMesa_MovimentacaoAbertasTransferenciasECancelados()
@@ -272,7 +272,7 @@ namespace PedidosOnline.Tests
             }
         }
 
-        // J-062-2 with J-068-8: a table calls its waiter; the call is printed on the till's printer
+        // A table calls its waiter; the call is printed on the till's printer
         [Fact]
         public void SolicitarGarcomMesa_ChamadoImpresso()
         {
@@ -285,8 +285,8 @@ namespace PedidosOnline.Tests
             Assert.Contains(Directory.GetFiles("C:/Ms/Spool", "*.txt").Select(f => File.ReadAllText(f, System.Text.Encoding.Default)), t => t.Contains("SOLICITACAO DE GARCOM") && t.Contains("Mesa: 6804"));
         }
 
-        // J-012-27: user 9999's day master password checked by the library (RetornaMasterPassword)
-        // J-062-2 with J-068-9: an employee signs in with the password kept for them, and user 9999
+        // User 9999's day master password checked by the library (RetornaMasterPassword)
+        // An employee signs in with the password kept for them, and user 9999
         // with the day's master password; a wrong password is refused
         [Fact]
         public void AutenticarFuncionario_SenhaDoFuncionarioESenhaMestre()

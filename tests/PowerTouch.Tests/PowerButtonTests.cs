@@ -50,7 +50,7 @@ public class PowerButtonTests
     }
 
     [Fact]
-    public void J002_1_BotaoToggleEMenuQueLevantaMenuButtonPressed()
+    public void BotaoToggleEMenuQueLevantaMenuButtonPressed()
     {
         using (var f = new Form())
         {

@@ -22,7 +22,7 @@ Public Class AberturaTests
         Config.Licenca_PedidoOnline = False
     End Sub
 
-    ' J-012-28: the library's process starters (rodandoHorarioVerao, rodandoNFCe's check of the running processes)
+    ' The library's process starters (rodandoHorarioVerao, rodandoNFCe's check of the running processes)
     ' J-LCH-4, J-LCH-5: accepting starts the print manager (by its path with spaces, unquoted, as
     ' VB's Shell takes it), the daylight-saving helper and the PDV with its mode, with the NFC-e,
     ' iRestaurante and online orders services it is licensed for (Windows services, which this

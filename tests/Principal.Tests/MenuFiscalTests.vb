@@ -55,7 +55,7 @@ Public Class MenuFiscalTests
         Return textos
     End Function
 
-    ' J-036-3, with J-069-2's product table (069's TabelaProdutoECF): Tabela de Produtos, confirmed: the product table of the store is written to its file
+    ' With 069's product table (TabelaProdutoECF): Tabela de Produtos, confirmed: the product table of the store is written to its file
     ' with the seeded product, and signed (the EAD line), and the program says where
     <Fact>
     Public Sub TabelaDeProdutosEmArquivo()
@@ -83,7 +83,7 @@ Public Class MenuFiscalTests
         End Try
     End Sub
 
-    ' J-036-7: Arquivo de DAV Emitidos, for a day: the DAVs whose quote was made that day are written
+    ' Arquivo de DAV Emitidos, for a day: the DAVs whose quote was made that day are written
     ' to their file, one a line (number, date, buyer, value), and the program says where
     <Fact>
     Public Sub DavEmitidosEmArquivo()
@@ -104,7 +104,7 @@ Public Class MenuFiscalTests
         End Try
     End Sub
 
-    ' J-036-6: Vendas do Período (Convênio 57/95), for a day: the period's Sintegra file is written,
+    ' Vendas do Período (Convênio 57/95), for a day: the period's Sintegra file is written,
     ' from its header (record 10, with the day) to its totals (record 90), and the program says where
     <Fact>
     Public Sub VendasDoPeriodoEmArquivoSintegra()

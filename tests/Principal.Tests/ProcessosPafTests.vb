@@ -12,7 +12,7 @@ Public Class ProcessosPafTests
         Assert.True((New ClasseFuncoesGerais).ConfiguracaoMrCHEF(True, False))
     End Sub
 
-    ' J-069-1: the stock table as a file: its E1 header with the store's CNPJ, an E2 line for the
+    ' The stock table as a file: its E1 header with the store's CNPJ, an E2 line for the
     ' store's product, the E9 count, signed (EAD) with the store's PAF-ECF key pair (a store of the
     ' test's own, 969, so that products other tests leave in store 1 stay out)
     <Fact>
@@ -39,7 +39,7 @@ Public Class ProcessosPafTests
         End Try
     End Sub
 
-    ' J-069-7: the production-index report of the store (a composed product with its component and
+    ' The production-index report of the store (a composed product with its component and
     ' quantity) and its text file, where the fiscal menu then signs it
     <Fact>
     Public Sub IndicesTecnicosDeProducaoEmArquivo()
@@ -61,7 +61,7 @@ Public Class ProcessosPafTests
         End Try
     End Sub
 
-    ' J-069-3: the PAF-ECF identification is composed and sent to the ECF as a management report,
+    ' The PAF-ECF identification is composed and sent to the ECF as a management report,
     ' whose first step compares the ECF's serial with the licence record: without one (none ships)
     ' it is refused there with the library's message and none of its lines reaches the printer
     <Fact>
@@ -75,7 +75,7 @@ Public Class ProcessosPafTests
         Assert.DoesNotContain(impresso().Substring(antes).Split(ChrW(10)), Function(l) l.StartsWith("Gerencial|"))
     End Sub
 
-    ' J-069-5: the product-reclassification NF-e, as the till's opening and Z reduction run it when
+    ' The product-reclassification NF-e, as the till's opening and Z reduction run it when
     ' the closing settings ask for it (GeraNFeReclassProd): for the store's last movement day before
     ' today (a store of the test's own, 695, whose composed product was sold on the ECF yesterday),
     ' an entry note of its ingredient (CFOP 1926) and an exit note of the composed product (CFOP

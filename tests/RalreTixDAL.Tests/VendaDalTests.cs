@@ -8,7 +8,7 @@ namespace RalreTix.DAL.Tests
 {
     public class VendaDalTests
     {
-        // J-025-1: a card payment's result is stored through PagamentoToPay_Inserir, values as the suite writes them
+        // A card payment's result is stored through PagamentoToPay_Inserir, values as the suite writes them
         [Fact]
         public void SalvarVenda_GravaPagamento()
         {

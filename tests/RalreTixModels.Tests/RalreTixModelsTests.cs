@@ -8,7 +8,7 @@ namespace RalreTix.Models.Tests
 {
     public class RalreTixModelsTests
     {
-        // J-057-1: a payment receipt sent as the service's account contract comes back with its items
+        // A payment receipt sent as the service's account contract comes back with its items
         [Fact]
         public void ComprovanteEnviadoComoContaChegaComSeusItens()
         {
@@ -30,7 +30,7 @@ namespace RalreTix.Models.Tests
             Assert.Equal("Suco", lido.Produtos[0].Descricao);
         }
 
-        // J-057-2: the logger writes each error to LogServicoIntegracao.log
+        // The logger writes each error to LogServicoIntegracao.log
         [Fact]
         public void ErroGravadoNoArquivoDeLog()
         {

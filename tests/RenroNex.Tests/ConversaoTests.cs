@@ -21,7 +21,7 @@ namespace RenroNex.Tests
             Thread.CurrentThread.CurrentCulture = _cultura;
         }
 
-        // J-056-1: the conversion extensions (ConverterExtensionsMethods) on database and typed values
+        // The conversion extensions (ConverterExtensionsMethods) on database and typed values
         [Fact]
         public void ValoresDoBancoETextoSaoConvertidosComSeusPadroes()
         {

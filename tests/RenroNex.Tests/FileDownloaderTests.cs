@@ -22,7 +22,7 @@ namespace RenroNex.Tests
             Directory.Delete(_pasta, true);
         }
 
-        // J-056-5: an HTTP download resumed from its partial file, with progress and its error event
+        // An HTTP download resumed from its partial file, with progress and its error event
         [Fact]
         public void DownloadHttpContinuaDoArquivoParcialEAvisaErro()
         {
@@ -63,7 +63,7 @@ namespace RenroNex.Tests
             }
         }
 
-        // J-056-5: a server that ignores the range sends the whole file, which replaces the partial one
+        // A server that ignores the range sends the whole file, which replaces the partial one
         [Fact]
         public void DownloadHttpSemRangeNaoEmendaNoArquivoParcial()
         {
@@ -84,7 +84,7 @@ namespace RenroNex.Tests
             }
         }
 
-        // J-056-5: an FTP download, the folder's list and a file deleted
+        // An FTP download, the folder's list and a file deleted
         [Fact]
         public void FtpBaixaListaEApaga()
         {

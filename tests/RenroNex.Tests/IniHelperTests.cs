@@ -10,7 +10,7 @@ namespace RenroNex.Tests
 {
     public class IniHelperTests
     {
-        // J-056-2: a value written to the system INI (c:\ms\misterchefnet\misterchefnet.ini) and read back
+        // A value written to the system INI (c:\ms\misterchefnet\misterchefnet.ini) and read back
         [Fact]
         public void ValorGravadoNoIniDoSistemaELidoDeVolta()
         {

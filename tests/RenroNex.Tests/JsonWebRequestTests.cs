@@ -23,7 +23,7 @@ namespace RenroNex.Tests
 
     public class JsonWebRequestTests
     {
-        // J-056-6: JSON GET and POST to a service, and its error
+        // JSON GET and POST to a service, and its error
         [Fact]
         public void GetEPostTrazemARespostaDoServico()
         {

@@ -5,7 +5,7 @@ namespace RenroNex.Tests
 {
     public class ValidacaoDadosTests
     {
-        // J-056-4: CPF and CNPJ by their check digits
+        // CPF and CNPJ by their check digits
         [Fact]
         public void CpfECnpjSaoConferidosPelosDigitos()
         {
@@ -16,7 +16,7 @@ namespace RenroNex.Tests
             Assert.False(ValidacaoDados.ValidarCPFCNPJ("1234"));
         }
 
-        // J-056-4: e-mail and vehicle plate
+        // E-mail and vehicle plate
         [Fact]
         public void EmailEPlacaSeguemSeusPadroes()
         {

@@ -29,7 +29,7 @@ namespace RenroNex.Tests
 
     public class XMLParseHelperTests
     {
-        // J-056-3: an object to XML and back, also from base64
+        // An object to XML and back, also from base64
         [Fact]
         public void ObjetoViraXmlEVolta()
         {
@@ -49,7 +49,7 @@ namespace RenroNex.Tests
             Assert.Equal(pedido.Data, lido.Data);
         }
 
-        // J-056-3: the safe read of a node found by its name
+        // The safe read of a node found by its name
         [Fact]
         public void LeituraSeguraPreenchePorNomeDeElementoAtributoELista()
         {
@@ -75,7 +75,7 @@ namespace RenroNex.Tests
             Assert.Null(XMLParseHelper.ConverterXMLBase64ParaObjectSafe<Pedido>(" "));
         }
 
-        // J-056-3: the safe read of a whole document, which begins with its XML declaration
+        // The safe read of a whole document, which begins with its XML declaration
         [Fact]
         public void LeituraSeguraDeDocumentoComDeclaracao()
         {

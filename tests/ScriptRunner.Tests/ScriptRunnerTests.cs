@@ -87,7 +87,7 @@ namespace ScriptRunner.Tests
             }
         }
 
-        // J-070-2 (`/R <dll>,<resource>`): the runner's resource job, given the assembly's absolute
+        // `/R <dll>,<resource>`: the runner's resource job, given the assembly's absolute
         // path (from the command line no path form reaches it under Mono: a Unix path starts with
         // the switches' slash, and LoadFile refuses a Windows one as not rooted)
         [Fact]

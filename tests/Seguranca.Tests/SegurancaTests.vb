@@ -6,7 +6,7 @@ Imports Xunit
 Public Class SegurancaTests
 
     <Fact>
-    Public Sub J071_2_TextoCifradoVoltaComAMesmaChaveENaoComOutra()
+    Public Sub TextoCifradoVoltaComAMesmaChaveENaoComOutra()
         Dim cripto As New ClasseCriptografia
         Dim cifrado As String = cripto.Criptografa("Licença 0001 Loja 1", True, "chave-da-loja")
         Assert.NotEqual("Licença 0001 Loja 1", cifrado)
@@ -19,7 +19,7 @@ Public Class SegurancaTests
     End Sub
 
     <Fact>
-    Public Sub J071_1_ImpressaoDaMaquinaVemDaDllEEhSempreAMesma()
+    Public Sub ImpressaoDaMaquinaVemDaDllEEhSempreAMesma()
         Using t As New PastaMs()
             Dim cripto As New ClasseCriptografia
             Dim disco As String = cripto.RetornaSerialHD()
@@ -35,7 +35,7 @@ Public Class SegurancaTests
     End Sub
 
     <Fact>
-    Public Sub J071_3_DataDoArquivoMudada()
+    Public Sub DataDoArquivoMudada()
         Using t As New PastaMs()
             Dim arquivo As String = "C:\Ms\MisterChefNet\Licenca.seg"
             IO.File.WriteAllText(Path.Combine(t.Pasta, "C:/Ms/MisterChefNet/Licenca.seg"), "x")
@@ -47,7 +47,7 @@ Public Class SegurancaTests
     End Sub
 
     <Fact>
-    Public Sub J071_4_IniTextoETextoDeLarguraFixa()
+    Public Sub IniTextoETextoDeLarguraFixa()
         Using t As New PastaMs()
             t.Ini("[Geral]", "Loja=12")
             Dim firmware As New Firmware
@@ -63,7 +63,7 @@ Public Class SegurancaTests
     End Sub
 
     <Fact>
-    Public Sub J071_5_LogDeErroSoComGravaLogErroLigado()
+    Public Sub LogDeErroSoComGravaLogErroLigado()
         Using t As New PastaMs()
             Dim log As String = Path.Combine(t.Pasta, "C:/Ms/MisterChefNet/MChefErr.log")
             Dim erro As Exception

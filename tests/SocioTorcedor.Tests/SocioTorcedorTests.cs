@@ -27,7 +27,7 @@ namespace SocioTorcedor.Tests
             return pasta;
         }
 
-        // J-049-1, J-049-2 and J-049-3 (its upload of the pending files): the day's lists downloaded
+        // The day's lists downloaded
         // and decrypted, a member found by CPF and the product discounts computed.
         // The lists are fetched from the FTP stand-in's OUT into C:\ under the working folder, as
         // the program does, after the pending sales file went to IN.
@@ -70,7 +70,7 @@ namespace SocioTorcedor.Tests
             }
         }
 
-        // J-049-2: a discount that leaves nothing to pay is refused
+        // A discount that leaves nothing to pay is refused
         [Fact]
         public void DescontoQueNaoDeixaValorAPagarERecusado()
         {
@@ -81,7 +81,7 @@ namespace SocioTorcedor.Tests
             Assert.Throws<ArgumentException>(() => socio.CalcularDescontoSocioTorcedor(2, 5m, 1));
         }
 
-        // J-049-4 and J-049-3 (the sales output file):
+        // The sales output file:
         // A table sale with member discounts on the SQL Server stand-in: its CPF is found and the
         // sales file written encrypted holds each discounted item.
         [Fact]

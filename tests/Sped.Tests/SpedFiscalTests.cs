@@ -12,7 +12,7 @@ using Xunit;
 namespace Sped.Tests
 {
     /// <summary>
-    /// J-043-1: the EFD file of a store and month, from the suite's own tables (made from
+    /// The EFD file of a store and month, from the suite's own tables (made from
     /// database/MISTERCHEFNET.sql) on the SQL Server stand-in.
     /// </summary>
     public class SpedFiscalTests

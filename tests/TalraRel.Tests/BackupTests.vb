@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' Manutenção ▸ Backup (J-054-153), behind the licence check: the local database is detached on
+''' Manutenção ▸ Backup, behind the licence check: the local database is detached on
 ''' the SQL Server stand-in, its data and log files copied into the backup folder and the database
 ''' attached again from them.
 ''' </summary>

@@ -6,7 +6,7 @@ Imports Xunit
 ''' <summary>
 ''' The registers of the Cadastros ▸ Lojas menu, the note types' configuration, the cash book's
 ''' payment methods, the manual Z reductions and the product registers not in ProdutosTests
-''' and their export and import (J-054-15, 20, 22..24, 29..32, 35, 42..45, 149, 150),
+''' and their export and import,
 ''' each opened as its menu item (or the screen that starts it) opens it, behind the licence check,
 ''' on rows the test seeds.
 ''' </summary>
@@ -61,7 +61,7 @@ Public Class Cadastros2Tests
         Return Not mensagens.Any(Function(m) m.Contains("inválid") OrElse m.Contains("Comando") OrElse m.Contains("Erro") OrElse m.Contains("negado"))
     End Function
 
-    ' J-054-23 Cadastros ▸ Lojas ▸ Áreas: a new store area is saved with its description; a second
+    ' Cadastros ▸ Lojas ▸ Áreas: a new store area is saved with its description; a second
     ' one under the same name is refused with the screen's message
     <Fact>
     Public Sub AreaNovaGravadaSemRepetirNome()
@@ -79,7 +79,7 @@ Public Class Cadastros2Tests
         Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [Area_Loja] WHERE [NOME_AREA] = 'TESTE I27 AREA'").Rows.Count)
     End Sub
 
-    ' J-054-23 Cadastros ▸ Lojas ▸ Modelos: a new store model is saved and shows in the list
+    ' Cadastros ▸ Lojas ▸ Modelos: a new store model is saved and shows in the list
     <Fact>
     Public Sub ModeloLojaNovoGravado()
         Dim mensagens = Tela.Abre(Of FRM_Cadastro_Modelo_Loja)(
@@ -96,7 +96,7 @@ Public Class Cadastros2Tests
         Assert.Equal("QUIOSQUE", CStr(Ambiente.Consulta("SELECT [Descricao] FROM [Modelo_Loja] WHERE [MODELOLOJA] = 'TESTE I27 MODELO'").Rows(0)(0)))
     End Sub
 
-    ' J-054-22 Cadastros ▸ Lojas ▸ Lançamento de Pontos: the store and the reason typed by code
+    ' Cadastros ▸ Lojas ▸ Lançamento de Pontos: the store and the reason typed by code
     ' (Enter) bring their names and points, and the posting is saved
     <Fact>
     Public Sub PontosLancadosParaLoja()
@@ -119,7 +119,7 @@ Public Class Cadastros2Tests
         Assert.Equal(Today, CDate(linha.Rows(0)("Data Pontuação")).Date)
     End Sub
 
-    ' J-054-44 Livro Caixa ▸ Formas de Pagamento: a store's ticket becomes a payment method with
+    ' Livro Caixa ▸ Formas de Pagamento: a store's ticket becomes a payment method with
     ' its deposit account and accounts plan
     <Fact>
     Public Sub FormaPagamentoNovaGravada()
@@ -143,7 +143,7 @@ Public Class Cadastros2Tests
         Assert.Equal("VALES", CStr(linha.Rows(0)(1)))
     End Sub
 
-    ' J-054-42 Cadastros ▸ Tipo de Nota - Configurações: a note type gets its operation nature and
+    ' Cadastros ▸ Tipo de Nota - Configurações: a note type gets its operation nature and
     ' taxed flag, saved in [TIPONF_CFOP]
     <Fact>
     Public Sub TipoNotaConfiguracaoGravada()
@@ -170,7 +170,7 @@ Public Class Cadastros2Tests
                           "VALUES (" & codigo & ", '" & nome & "', 'TESTE I27 GRUPO', 'TESTE I27 SUBGRUPO', 'UN', " & preco & ", 1, " & If(identificado, 1, 0) & ")")
     End Sub
 
-    ' J-054-35 Produtos ▸ Identificadores: a product that takes identifiers (typed by code, Enter)
+    ' Produtos ▸ Identificadores: a product that takes identifiers (typed by code, Enter)
     ' gets a unit's identifier; the same identifier again is refused with the screen's message
     <Fact>
     Public Sub IdentificadorIncluidoSemRepetir()
@@ -198,7 +198,7 @@ Public Class Cadastros2Tests
         Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [PRODUTO_NUMIDENT] WHERE [Código Produto] = 99127101").Rows.Count)
     End Sub
 
-    ' J-054-43 Happy Hour (from the product screen): a product of the menu is sold at a discount
+    ' Happy Hour (from the product screen): a product of the menu is sold at a discount
     ' on Fridays from 18:00 to 20:00 with the parent product
     <Fact>
     Public Sub HappyHourGravado()
@@ -223,7 +223,7 @@ Public Class Cadastros2Tests
         Assert.Equal(1, linha.Rows.Count)
     End Sub
 
-    ' J-054-32 Produtos ▸ Composições: a composite product typed by code gets an ingredient with its
+    ' Produtos ▸ Composições: a composite product typed by code gets an ingredient with its
     ' quantity (Enter), which shows in its list, and its preparation method (Gravar)
     <Fact>
     Public Sub ComposicaoComModoPreparoGravada()
@@ -272,7 +272,7 @@ Public Class Cadastros2Tests
         relogio.Start()
     End Sub
 
-    ' J-054-24 Cadastros ▸ Lojas ▸ Mix ▸ Modelos: a group picked from the list joins the store
+    ' Cadastros ▸ Lojas ▸ Mix ▸ Modelos: a group picked from the list joins the store
     ' model's mix with its products
     <Fact>
     Public Sub MixDoModeloRecebeGrupo()
@@ -295,7 +295,7 @@ Public Class Cadastros2Tests
         Assert.Equal("TESTE I27 GRUPO", CStr(linha.Rows(0)("GRUPO")))
     End Sub
 
-    ' J-054-24 Cadastros ▸ Lojas ▸ Mix ▸ Lojas: a store of a model (typed by code, Enter) gets a
+    ' Cadastros ▸ Lojas ▸ Mix ▸ Lojas: a store of a model (typed by code, Enter) gets a
     ' group picked from the list in its own mix, which the store then points at
     <Fact>
     Public Sub MixDaLojaRecebeGrupo()
@@ -321,7 +321,7 @@ Public Class Cadastros2Tests
         Assert.Equal(CInt(linha.Rows(0)(1)), CInt(linha.Rows(0)(2)))
     End Sub
 
-    ' J-012-26: the loyalty offer's redemption (VerificaOfertaFidelidade)
+    ' The loyalty offer's redemption (VerificaOfertaFidelidade)
     ' Produtos ▸ Fidelidade Web: an offer redeemed on a sale (a tenth off for 30 points) takes its
     ' percent of the sale's items less the combos' discount, and its points, as the sale screens ask
     <Fact>
@@ -342,7 +342,7 @@ Public Class Cadastros2Tests
         End Try
     End Sub
 
-    ' J-054-29 Produtos ▸ Combo: a combo with its discount and a subgroup of two items (all of its
+    ' Produtos ▸ Combo: a combo with its discount and a subgroup of two items (all of its
     ' products) is saved in the store
     <Fact>
     Public Sub ComboComSubgrupoGravado()
@@ -367,7 +367,7 @@ Public Class Cadastros2Tests
         Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [ComboEstoque] WHERE [CODIGOCOMBO] = " & codigo & " AND [CODIGOLOJA] = 1 AND [CodigoEstoque] = 99127107").Rows.Count)
     End Sub
 
-    ' J-054-30 Produtos ▸ Produtos Especiais: a product typed by code gets an add-on (its code, then
+    ' Produtos ▸ Produtos Especiais: a product typed by code gets an add-on (its code, then
     ' Enter on its name), which shows in its list
     <Fact>
     Public Sub AdicionalGravado()
@@ -389,7 +389,7 @@ Public Class Cadastros2Tests
         Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [Adicionais] WHERE [Código Produto] = 99127108 AND [Código Adicional] = 99127109 AND [Loja] = 1").Rows.Count)
     End Sub
 
-    ' J-054-31 Produtos ▸ Ordenação de Produtos: a subgroup's products are put in alphabetical order
+    ' Produtos ▸ Ordenação de Produtos: a subgroup's products are put in alphabetical order
     ' of their touch-screen texts (the screen's "ordem alfabética", answered Yes)
     <Fact>
     Public Sub OrdenacaoAlfabeticaDoSubgrupo()
@@ -409,7 +409,7 @@ Public Class Cadastros2Tests
         Assert.Equal({"TESTE I27 A", "TESTE I27 B"}, ordem.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
     End Sub
 
-    ' J-054-15 Cadastros ▸ Dados de Redução Z: a Z reduction typed by hand (its ECF, counters and
+    ' Cadastros ▸ Dados de Redução Z: a Z reduction typed by hand (its ECF, counters and
     ' dates; the partial totals left blank become T) is saved in the store's map and shows in its list
     <Fact>
     Public Sub ReducaoZManualGravada()
@@ -434,7 +434,7 @@ Public Class Cadastros2Tests
         Assert.Equal(1500, CInt(linha.Rows(0)("COO")))
     End Sub
 
-    ' J-054-20 Cadastros ▸ Integração Pedidos Online: a new online-order channel of the store is
+    ' Cadastros ▸ Integração Pedidos Online: a new online-order channel of the store is
     ' saved under its code with its accounts plan and the commission its bills to pay are made with
     <Fact>
     Public Sub IntegracaoPedidosOnlineGravada()
@@ -464,7 +464,7 @@ Public Class Cadastros2Tests
         Assert.Equal("APLICATIVOS", CStr(linha.Rows(0)("Plano Contas 2")))
     End Sub
 
-    ' J-054-45 copy to the other stores (multi-store licence, copying registrations on): the
+    ' Copy to the other stores (multi-store licence, copying registrations on): the
     ' composition just saved is copied, on "Todas" of the copy question, to the operator's other
     ' store that sells the product
     <Fact>
@@ -533,7 +533,7 @@ Public Class Cadastros2Tests
         Return mensagens
     End Function
 
-    ' J-054-150 Manutenção ▸ Importação ▸ Cadastro de Clientes: the store's customer file (a zip the
+    ' Manutenção ▸ Importação ▸ Cadastro de Clientes: the store's customer file (a zip the
     ' head office left in the licence's folder on its FTP server) is fetched, taken off the server and
     ' unzipped; the Access file in it cannot be read here, which the job reports as its code does
     <Fact>
@@ -569,7 +569,7 @@ Public Class Cadastros2Tests
         Assert.Equal("Erro ao importar clientes!", mensagens.Last())
     End Sub
 
-    ' J-054-150 Manutenção ▸ Importação ▸ Tabela de Produtos: the store's product file is fetched from
+    ' Manutenção ▸ Importação ▸ Tabela de Produtos: the store's product file is fetched from
     ' the head office's FTP folder of the store and unzipped as the customers' is; unlike theirs, a
     ' file that cannot be linked is thrown away and a new export asked for, as its code does
     <Fact>
@@ -602,7 +602,7 @@ Public Class Cadastros2Tests
         Assert.Equal("Ocorreu um erro com a importação dos produtos, solicite uma nova exportação a central !", mensagens.Last())
     End Sub
 
-    ' J-054-149 Manutenção ▸ Exportação ▸ Cadastro de Clientes: the store is ticked and its customer
+    ' Manutenção ▸ Exportação ▸ Cadastro de Clientes: the store is ticked and its customer
     ' file is started from the empty Access template; the template cannot be opened here, which ends
     ' the export as its code handles it
     <Fact>

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The registers of the Cadastros menu (J-054-7..27, 37..42), each opened as its menu item opens
+''' The registers of the Cadastros menu, each opened as its menu item opens
 ''' it, behind the licence check, on rows the test seeds.
 ''' </summary>
 Public Class CadastrosTests
@@ -42,7 +42,7 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Tickets] WHERE [Nome Ticket] LIKE 'TESTE I27%'")
     End Sub
 
-    ' J-054-7 Cadastros ▸ Bairros: F3 starts a new neighbourhood, F3 again saves it with its store
+    ' Cadastros ▸ Bairros: F3 starts a new neighbourhood, F3 again saves it with its store
     ' and operator, and it shows in the list
     <Fact>
     Public Sub BairroNovoGravado()
@@ -64,7 +64,7 @@ Public Class CadastrosTests
         Assert.Equal("ADMINISTRADOR", CStr(linha.Rows(0)(1)))
     End Sub
 
-    ' J-054-10 Cadastros ▸ Clientes: a new customer with phone, address and delivery fee is saved
+    ' Cadastros ▸ Clientes: a new customer with phone, address and delivery fee is saved
     <Fact>
     Public Sub ClienteNovoGravado()
         Ambiente.Consulta("INSERT INTO [IBGE Municipio] ([CODIGO IBGE], [MUNICIPIO]) VALUES (2999127, 'TESTE I27 CIDADE')")
@@ -91,7 +91,7 @@ Public Class CadastrosTests
         Assert.Equal(5D, CDec(linha.Rows(0)("Taxa Entrega")))
     End Sub
 
-    ' J-054-18 Cadastros ▸ Fornecedores: a new supplier without a name is not saved; the screen says why
+    ' Cadastros ▸ Fornecedores: a new supplier without a name is not saved; the screen says why
     <Fact>
     Public Sub FornecedorSemNomeRecusado()
         ' the licence's state, as a passed licence check leaves it: the screen shows each supplier
@@ -110,7 +110,7 @@ Public Class CadastrosTests
         Assert.Equal(antes, CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [Fornecedores]").Rows(0)(0)))
     End Sub
 
-    ' J-054-21 Cadastros ▸ Lojas ▸ Lojas: the stores' screen opens (its certificate list read from
+    ' Cadastros ▸ Lojas ▸ Lojas: the stores' screen opens (its certificate list read from
     ' the user's store MY) with the stores in its list
     <Fact>
     Public Sub LojasAbreComAsLojas()
@@ -139,7 +139,7 @@ Public Class CadastrosTests
             End Sub)
     End Function
 
-    ' J-054-14 Cadastros ▸ CST/CSOSN: a new tax situation code is saved
+    ' Cadastros ▸ CST/CSOSN: a new tax situation code is saved
     <Fact>
     Public Sub CstNovoGravado()
         Dim mensagens = Novo(Of FRM_Cadastro_CST)(Sub() FuncoesDados.TelaCadastroCST(False, False), "VariavelGravacao",
@@ -148,7 +148,7 @@ Public Class CadastrosTests
         Assert.Equal("998", CStr(Ambiente.Consulta("SELECT [Código CST] FROM [CST] WHERE [Nome CST] = 'TESTE I27 CST'").Rows(0)(0)))
     End Sub
 
-    ' J-054-17 Cadastros ▸ Estoque Auxiliar: a new stock location of the store is saved
+    ' Cadastros ▸ Estoque Auxiliar: a new stock location of the store is saved
     <Fact>
     Public Sub EstoqueAuxiliarNovoGravado()
         Dim mensagens = Novo(Of FRM_Cadastro_Estoque)(Sub() FuncoesDados.TelaCadastroEstoqueAuxiliar(False, False), "VariavelGravacao",
@@ -157,7 +157,7 @@ Public Class CadastrosTests
         Assert.Equal(1, CInt(Ambiente.Consulta("SELECT [Loja] FROM [Estoque Cadastro] WHERE [Nome Estoque] = 'TESTE I27 DEPOSITO'").Rows(0)(0)))
     End Sub
 
-    ' J-054-25 Cadastros ▸ Motivos de Cancelamento: a new reason is saved
+    ' Cadastros ▸ Motivos de Cancelamento: a new reason is saved
     <Fact>
     Public Sub MotivoCancelamentoNovoGravado()
         Dim mensagens = Novo(Of FRM_Cadastro_Motivos_Cancelamentos)(Sub() FuncoesDados.TelaCadastroMotivosCancelamentos(False, False), "VariavelGravacao",
@@ -166,7 +166,7 @@ Public Class CadastrosTests
         Assert.Equal("ADMINISTRADOR", CStr(Ambiente.Consulta("SELECT [Operador] FROM [Motivos Cancelamento] WHERE [Cancelamento] = 'TESTE I27 MOTIVO'").Rows(0)(0)))
     End Sub
 
-    ' J-054-26 Cadastros ▸ Observações de Pedido: a new kitchen note is saved under its code
+    ' Cadastros ▸ Observações de Pedido: a new kitchen note is saved under its code
     <Fact>
     Public Sub ObservacaoNovaGravada()
         Dim mensagens = Novo(Of FRM_Cadastro_Observacao_Pedido)(Sub() FuncoesDados.TelaCadastroObservacoesPedido(False, False), "VariavelGravacao",
@@ -175,7 +175,7 @@ Public Class CadastrosTests
         Assert.Equal(99127, CInt(Ambiente.Consulta("SELECT [Código Observação] FROM [Observações] WHERE [Observação] = 'TESTE I27 SEM CEBOLA'").Rows(0)(0)))
     End Sub
 
-    ' J-054-40 Cadastros ▸ Tickets: a new meal voucher with its days and fees is saved in the store
+    ' Cadastros ▸ Tickets: a new meal voucher with its days and fees is saved in the store
     <Fact>
     Public Sub TicketNovoGravado()
         Dim mensagens = Novo(Of FRM_Cadastro_Tickets)(Sub() FuncoesDados.TelaCadastroTickets(False, False), "VariavelGravacao",
@@ -186,7 +186,7 @@ Public Class CadastrosTests
         Assert.Equal(3.5D, CDec(linha.Rows(0)("Desconto")))
     End Sub
 
-    ' J-054-9 Cadastros ▸ CFOP: a new fiscal operation code is saved with its NF-e purpose
+    ' Cadastros ▸ CFOP: a new fiscal operation code is saved with its NF-e purpose
     <Fact>
     Public Sub CfopNovoGravado()
         Dim mensagens = Novo(Of FRM_Cadastro_CFOP)(Sub() FuncoesDados.TelaCadastroCFOP(False, False), "VariavelGravacao",
@@ -195,7 +195,7 @@ Public Class CadastrosTests
         Assert.Equal(1, Ambiente.Consulta("SELECT [FinalidadeNFe] FROM [CFOP] WHERE [Nome CFOP] = 'TESTE I27 CFOP'").Rows.Count)
     End Sub
 
-    ' J-054-12 Cadastros ▸ Contas Financeiras: a new bank account of the store is saved with its limit
+    ' Cadastros ▸ Contas Financeiras: a new bank account of the store is saved with its limit
     <Fact>
     Public Sub ContaFinanceiraNovaGravada()
         Dim mensagens = Novo(Of FRM_Cadastro_Contas_Financeiras)(Sub() FuncoesDados.TelaCadastroContasFinanceiras(False, False), "VariavelGravacao",
@@ -206,7 +206,7 @@ Public Class CadastrosTests
         Assert.Equal("12345-6", CStr(linha.Rows(0)("Conta Corrente")))
     End Sub
 
-    ' J-054-22 Cadastros ▸ Lojas ▸ Pontos Franquia: a new points reason is saved with its points
+    ' Cadastros ▸ Lojas ▸ Pontos Franquia: a new points reason is saved with its points
     <Fact>
     Public Sub MotivoPontosNovoGravado()
         Dim mensagens = Novo(Of FRM_Cadastro_Pontos_Franquias)(Sub() FuncoesDados.TelaCadastroMotivosPontosFranquia(False, False), "VariavelGravacao",
@@ -215,7 +215,7 @@ Public Class CadastrosTests
         Assert.Equal(15D, CDec(Ambiente.Consulta("SELECT [Quantidade Ponto] FROM [Motivos Pontos Franquia] WHERE [Nome Motivo] = 'TESTE I27 PONTOS'").Rows(0)(0)))
     End Sub
 
-    ' J-054-37 Cadastros ▸ Região: a new delivery region is saved
+    ' Cadastros ▸ Região: a new delivery region is saved
     <Fact>
     Public Sub RegiaoNovaGravada()
         Dim mensagens = Novo(Of FRM_Cadastro_Regiao)(Sub() FuncoesDados.TelaCadastroRegiao(False, False), "VariavelGravacao",
@@ -224,7 +224,7 @@ Public Class CadastrosTests
         Assert.Equal("ZONA NORTE", CStr(Ambiente.Consulta("SELECT [DESC_REGIAO] FROM [Regiao] WHERE [NOME_REGIAO] = 'TESTE I27 REGIAO'").Rows(0)(0)))
     End Sub
 
-    ' J-054-38 Cadastros ▸ Ruas e CEP: a street of a neighbourhood is saved with its delivery fee
+    ' Cadastros ▸ Ruas e CEP: a street of a neighbourhood is saved with its delivery fee
     <Fact>
     Public Sub RuaNovaGravadaComTaxaDeEntrega()
         Ambiente.Consulta("INSERT INTO [IBGE Municipio] ([CODIGO IBGE], [MUNICIPIO]) VALUES (2999127, 'TESTE I27 CIDADE')")
@@ -248,7 +248,7 @@ Public Class CadastrosTests
         Assert.Equal(7.5D, CDec(linha.Rows(0)("Taxa de Entrega")))
     End Sub
 
-    ' J-054-13 Cadastros ▸ Contabilistas: a new accountant is saved with CRC and CPF; a wrong CPF
+    ' Cadastros ▸ Contabilistas: a new accountant is saved with CRC and CPF; a wrong CPF
     ' is refused with the screen's message
     <Fact>
     Public Sub ContabilistaNovoGravadoECpfInvalidoRecusado()
@@ -261,7 +261,7 @@ Public Class CadastrosTests
         Assert.Equal("I27-001", CStr(Ambiente.Consulta("SELECT [CRC] FROM [Contadores] WHERE [NomeContador] = 'TESTE I27 CONTADOR'").Rows(0)(0)))
     End Sub
 
-    ' J-054-19 Cadastros ▸ Funcionários: a new employee is saved with the code as password, as the
+    ' Cadastros ▸ Funcionários: a new employee is saved with the code as password, as the
     ' screen then tells
     <Fact>
     Public Sub FuncionarioNovoGravadoComSenhaDoCodigo()
@@ -282,7 +282,7 @@ Public Class CadastrosTests
         Assert.Equal(UCase(ComSEG.CriptografaMisterChef("9127", True)), CStr(linha.Rows(0)("Senha")))
     End Sub
 
-    ' J-054-16 Cadastros ▸ Descontos: a new discount type is saved with its value
+    ' Cadastros ▸ Descontos: a new discount type is saved with its value
     <Fact>
     Public Sub DescontoNovoGravado()
         Dim mensagens = Novo(Of FRM_Cadastro_Desconto)(Sub() FuncoesDados.TelaCadastroDesconto(False, False), "FrmGravando",
@@ -291,7 +291,7 @@ Public Class CadastrosTests
         Assert.Equal(10D, CDec(Ambiente.Consulta("SELECT [Valor Desconto] FROM [Descontos Tipos] WHERE [Nome Desconto] = 'TESTE I27 DESCONTO'").Rows(0)(0)))
     End Sub
 
-    ' J-054-27 Cadastros ▸ Plano de Contas: a new account of plan 1 is saved with its expected value
+    ' Cadastros ▸ Plano de Contas: a new account of plan 1 is saved with its expected value
     <Fact>
     Public Sub PlanoDeContasNovoGravado()
         Dim mensagens = Novo(Of FRM_Cadastro_Plano_Contas)(Sub() FuncoesDados.TelaCadastroPlanoContas(False, False), "ComGravacao",
@@ -300,7 +300,7 @@ Public Class CadastrosTests
         Assert.Equal(1, Ambiente.Consulta("SELECT [Número Plano] FROM [Plano de Contas] WHERE [Nome Conta] = 'TESTE I27 ALUGUEL'").Rows.Count)
     End Sub
 
-    ' J-054-39 Cadastros ▸ Terminais x Estoque: a terminal's production point is tied to a stock location
+    ' Cadastros ▸ Terminais x Estoque: a terminal's production point is tied to a stock location
     <Fact>
     Public Sub TerminalEstoqueNovoGravado()
         Ambiente.Consulta("INSERT INTO [Estoque Cadastro] ([Código Estoque], [Nome Estoque], [Loja]) VALUES (99127, 'TESTE I27 DEPOSITO', 1)")
@@ -319,7 +319,7 @@ Public Class CadastrosTests
         Assert.Equal("COZINHA", CStr(linha.Rows(0)("Local Produção")))
     End Sub
 
-    ' J-054-41 Cadastros ▸ Tipo de Nota: a new outgoing invoice type that moves stock is saved
+    ' Cadastros ▸ Tipo de Nota: a new outgoing invoice type that moves stock is saved
     <Fact>
     Public Sub TipoNotaNovoGravado()
         Dim mensagens = Tela.Abre(Of FRM_Cadastro_Tipo_Nota)(
@@ -337,7 +337,7 @@ Public Class CadastrosTests
         Assert.True(CBool(linha.Rows(0)("ControlaEstoque")))
     End Sub
 
-    ' J-054-11 Cadastros ▸ Contas a Pagar: a new bill with its creditor, dates, value and accounts is saved
+    ' Cadastros ▸ Contas a Pagar: a new bill with its creditor, dates, value and accounts is saved
     <Fact>
     Public Sub ContaPagarNovaGravada()
         Dim mensagens = Novo(Of FRM_Cadastro_Contas_Pagar)(Sub() FuncoesDados.TelaCadastroContasPagar(False, False), "EmGravando",

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The register (J-054-83..88): opened with a float, a cash drop, closed; its rows in [Abertura
+''' The register: opened with a float, a cash drop, closed; its rows in [Abertura
 ''' Caixa], [Sangrias] and [Fechamento de Caixa].
 ''' </summary>
 Public Class CaixaTests
@@ -31,7 +31,7 @@ Public Class CaixaTests
         Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Abertura Controle]; DELETE FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Nº Cupons Zerados] WHERE [Nº Caixa] = 9; DELETE FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA'; DELETE FROM [Caixas em Uso] WHERE [Numero Caixa] = 9")
     End Sub
 
-    ' J-054-83: the register opens with the float typed on its screen
+    ' The register opens with the float typed on its screen
     <Fact>
     Public Sub AberturaGravaTroco()
         Dim relogio As New Timer With {.Interval = 300}
@@ -73,7 +73,7 @@ Public Class CaixaTests
         Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Abertura Caixa] WHERE [Nº Caixa] = 9").Rows.Count)
     End Sub
 
-    ' J-054-85: a cash drop asks its reason and is recorded as the register's payment "SANGRIA DINHEIRO"
+    ' A cash drop asks its reason and is recorded as the register's payment "SANGRIA DINHEIRO"
     <Fact>
     Public Sub SangriaGravaComMotivo()
         Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE CAIXA', '1', 9)")
@@ -96,8 +96,8 @@ Public Class CaixaTests
         Assert.Equal(40D, CDec(linhas.Rows(0)(0)))
     End Sub
 
-    ' J-012-6: the closing moves the register's tables from the till's database to the server's (TabelasMovimentoInsertALL)
-    ' J-054-84: the closing records the register's closing, finalised, and closes its opening
+    ' The closing moves the register's tables from the till's database to the server's (TabelasMovimentoInsertALL)
+    ' The closing records the register's closing, finalised, and closes its opening
     <Fact>
     Public Sub FechamentoGravaEFinaliza()
         Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 120, 'TESTE CAIXA', 1, 9, '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
@@ -124,7 +124,7 @@ Public Class CaixaTests
         Assert.Equal(CInt(fechamento.Rows(0)("Nº Fechamento")), CInt(abertura.Rows(0)(0)))
     End Sub
 
-    ' J-054-88: a closing's zipped tape, listed by Caixa ▸ Reimprime Fechamentos, is sent to the
+    ' A closing's zipped tape, listed by Caixa ▸ Reimprime Fechamentos, is sent to the
     ' spool again
     <Fact>
     Public Sub ReimpressaoDoFechamentoVaiAoSpool()
@@ -170,7 +170,7 @@ Public Class CaixaTests
         Assert.True(IO.File.Exists(spool), String.Join(" / ", mensagens))
     End Sub
 
-    ' J-054-84 in ECF mode: the closing offers the day's Z reduction and asks again before it; the
+    ' In ECF mode: the closing offers the day's Z reduction and asks again before it; the
     ' Z checks the ECF's serial against the licence file, which is absent here, so the ECF is left
     ' untouched with the program's own messages while the register's closing stays recorded
     <Fact>

@@ -23,7 +23,7 @@ Public Class CupomSatTests
         Tela.Fim()
     End Sub
 
-    ' J-012-20: an order of two cans paid in cash issued as a CF-e (EmitirCFe: the sale's XML sent
+    ' An order of two cans paid in cash issued as a CF-e (EmitirCFe: the sale's XML sent
     ' to the SAT, authorised, its file kept) and then cancelled (CancelarUltimoCFe)
     <Fact>
     Public Sub CFeEmitidoECancelado()

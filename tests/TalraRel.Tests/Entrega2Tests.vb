@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' Delivery (J-054-79..82): a waiting delivery order of a seeded customer dispatched with a seeded
+''' Delivery: a waiting delivery order of a seeded customer dispatched with a seeded
 ''' driver from the delivery screen.
 ''' </summary>
 Public Class Entrega2Tests
@@ -44,7 +44,7 @@ Public Class Entrega2Tests
         Application.DoEvents()
     End Sub
 
-    ' J-054-79: F5 on the customer's phone finds the waiting order and asks for its driver; the
+    ' F5 on the customer's phone finds the waiting order and asks for its driver; the
     ' driver's code sends the order out with him
     <Fact>
     Public Sub SaidaDoEntregador()
@@ -83,7 +83,7 @@ Public Class Entrega2Tests
     End Sub
 
 
-    ' J-054-82: the delivery orders overview lists the waiting order, open, with its customer and
+    ' The delivery orders overview lists the waiting order, open, with its customer and
     ' its items
     <Fact>
     Public Sub VisaoGeralDosPedidos()
@@ -98,7 +98,7 @@ Public Class Entrega2Tests
     End Sub
 
 
-    ' J-054-82: at the delivery central, Status das Lojas shows each store's last contact of the
+    ' At the delivery central, Status das Lojas shows each store's last contact of the
     ' capture and the minutes since
     <Fact>
     Public Sub StatusDasLojasNaCentral()
@@ -125,7 +125,7 @@ Public Class Entrega2Tests
     End Sub
 
 
-    ' J-054-78: the smaller delivery map (the sales map of the delivery screen) lists the order
+    ' The smaller delivery map (the sales map of the delivery screen) lists the order
     ' waiting under the delivery table, with its customer
     <Fact>
     Public Sub MapaMenorMostraPedidoEmEspera()
@@ -148,7 +148,7 @@ Public Class Entrega2Tests
 End Class
 
 ''' <summary>
-''' Cashier (J-054-86..95): the register's reconciliation, from its pending list.
+''' Cashier: the register's reconciliation, from its pending list.
 ''' </summary>
 Public Class Entrega2CaixaTests
     Implements IDisposable
@@ -197,7 +197,7 @@ Public Class Entrega2CaixaTests
         End Try
     End Function
 
-    ' J-054-86: a withdrawal in cash, within what the register holds, is recorded against the register
+    ' A withdrawal in cash, within what the register holds, is recorded against the register
     <Fact>
     Public Sub RetiradaDentroDoSaldo()
         Dim mensagens = Retirada(30D)
@@ -215,7 +215,7 @@ Public Class Entrega2CaixaTests
         Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Sangrias Local] WHERE [Nº Caixa] = 294").Rows.Count)
     End Sub
 
-    ' J-054-93: Financeiro ▸ Conciliação de Caixa lists the closing still to reconcile; Enter on it
+    ' Financeiro ▸ Conciliação de Caixa lists the closing still to reconcile; Enter on it
     ' opens its payments, and closing them reconciles it
     <Fact>
     Public Sub ConciliacaoDoFechamentoPendente()
@@ -249,7 +249,7 @@ Public Class Entrega2CaixaTests
         Assert.Equal(50D, CDec(recebido("Valor Total")))
     End Sub
 
-    ' J-054-95: Manutenção ▸ Reenvio de Arquivo XML, from a past day typed in its box, forgets the
+    ' Manutenção ▸ Reenvio de Arquivo XML, from a past day typed in its box, forgets the
     ' store's registers sent from that day on (sent again at the next opening), not those before
     <Fact>
     Public Sub ReenvioXmlAPartirDoDia()
@@ -296,7 +296,7 @@ Public Class Entrega2CaixaTests
     End Sub
 
 
-    ' J-054-94: Manutenção ▸ Importação ▸ Fechamentos starts the importer program; where it is not
+    ' Manutenção ▸ Importação ▸ Fechamentos starts the importer program; where it is not
     ' installed the launch stops with its own message
     <Fact>
     Public Sub ImportacaoSemOPrograma()

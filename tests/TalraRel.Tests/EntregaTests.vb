@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' Delivery (J-054-77..82): orders for a seeded customer, with the customer's delivery fee, on the
+''' Delivery: orders for a seeded customer, with the customer's delivery fee, on the
 ''' delivery map.
 ''' </summary>
 Public Class EntregaTests
@@ -31,7 +31,7 @@ Public Class EntregaTests
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Código Cliente] = 99901; DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 29; DELETE FROM [Entrega Pagamento] WHERE [Nº Pedido] IN (SELECT [Nº Cupom] FROM [Contas Fechadas] WHERE [Código Cliente] = 99901); DELETE FROM [Contas Fechadas] WHERE [Código Cliente] = 99901; DELETE FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = 99901; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = 99901 OR [Código Cliente] = 99901; DELETE FROM [Estoque] WHERE [Código Produto] = 999011 OR [Nome Produto] = 'TESTE TAXA'")
     End Sub
 
-    ' J-054-78: a closed delivery order waiting under the delivery table shows on the map with its
+    ' A closed delivery order waiting under the delivery table shows on the map with its
     ' customer, and the focused order's items
     <Fact>
     Public Sub MapaMostraPedidoEItens()
@@ -114,7 +114,7 @@ Public Class EntregaTests
         Application.DoEvents()
     End Sub
 
-    ' J-054-77: the phone order is saved under the delivery table with the customer's
+    ' The phone order is saved under the delivery table with the customer's
     ' neighbourhood fee, its bill holds the fee, and it waits on the delivery map
     <Fact>
     Public Sub PedidoGravadoComTaxaDoBairro()

@@ -26,7 +26,7 @@ Public Class Entregas3Tests
         Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [MESA] IN (926802, 926803, 926804); DELETE FROM [Abertura Gaveta] WHERE [Operador] = 'TESTE GAVETA'")
     End Sub
 
-    ' J-066-1, its first step: the accounts still open from before the business day (a table's
+    ' The pending-sales check's first step: the accounts still open from before the business day (a table's
     ' launched order among them) are listed for their screens, each with its total; one opened on
     ' the day itself is not (the settling then stops at the ECF's licence check, see README)
     <Fact>

@@ -3,8 +3,8 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' Scheduled deliveries (J-054-81: the delivery order scheduled from its payment screen, the
-''' delivery map filtered to the scheduled ones) and the receipts of closed registers (J-054-92:
+''' Scheduled deliveries (the delivery order scheduled from its payment screen, the
+''' delivery map filtered to the scheduled ones) and the receipts of closed registers (
 ''' Vendas ▸ Visualiza Cupons, with the receipt's NFC-e and online-order data and its NF-e protocol).
 ''' </summary>
 Public Class Entregas4Tests
@@ -42,7 +42,7 @@ Public Class Entregas4Tests
                           "DELETE FROM [Caixa] WHERE [Nº Caixa] = 9492; DELETE FROM [Produto] WHERE [Nº Caixa] = 9492; DELETE FROM [ECF LOG] WHERE [nº caixa] = '9492'; DELETE FROM [IntegracaoPedidosOnline] WHERE [CodigoIntegracao] = 9492")
     End Sub
 
-    ' J-054-81: a phone order for a seeded customer, scheduled on its payment screen (Entrega
+    ' A phone order for a seeded customer, scheduled on its payment screen (Entrega
     ' Programada) for tomorrow with a note, is saved as a scheduled delivery with that hour
     <Fact>
     Public Sub PedidoAgendadoNaEntregaProgramada()
@@ -152,7 +152,7 @@ Public Class Entregas4Tests
         End Try
     End Sub
 
-    ' J-054-81: the delivery map's "Filtrar Entrega Programada" with the filter's agreed period
+    ' The delivery map's "Filtrar Entrega Programada" with the filter's agreed period
     ' shows the scheduled order inside it, with its agreed hour and note, not one outside it nor
     ' an order not scheduled
     <Fact>
@@ -217,7 +217,7 @@ Public Class Entregas4Tests
         Application.DoEvents()
     End Sub
 
-    ' J-054-92: Vendas ▸ Visualiza Cupons finds a closed register's receipt by day and register
+    ' Vendas ▸ Visualiza Cupons finds a closed register's receipt by day and register
     ' and shows its items, payment, NFC-e and online order; the NF-e protocol typed is saved
     <Fact>
     Public Sub CupomDeCaixaFechadoVisualizado()

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The purchasing, production and label jobs of the Produtos menu (J-054-108, 110, 115), each opened as its
+''' The purchasing, production and label jobs of the Produtos menu, each opened as its
 ''' menu item opens it, behind the licence check, on a supplier and products the test seeds
 ''' (99331001.., supplier 99331).
 ''' </summary>
@@ -54,7 +54,7 @@ Public Class Estoque3Tests
         Return relogio
     End Function
 
-    ' J-054-108 Produtos ▸ Cotação e Pedidos de Compra: the group's products below their minimum
+    ' Produtos ▸ Cotação e Pedidos de Compra: the group's products below their minimum
     ' listed with the quantity to buy, priced by the seeded supplier and chosen as its winner,
     ' become one purchase order for that supplier in [Pedidos Compras], on order in [Estoque]
     <Fact>
@@ -95,7 +95,7 @@ Public Class Estoque3Tests
         Assert.Equal(6D, CDec(Ambiente.Consulta("SELECT [Encomendado] FROM [Estoque] WHERE [Código Produto] = " & Produto1 & " AND [Loja] = 1").Rows(0)(0)))
     End Sub
 
-    ' J-054-110 Produtos ▸ Produção: three units of a processed composed product made raise its
+    ' Produtos ▸ Produção: three units of a processed composed product made raise its
     ' stock by three and lower its component's by the two a unit takes, and the entry is listed
     <Fact>
     Public Sub ProducaoBaixaComponentesESomaComposto()
@@ -126,7 +126,7 @@ Public Class Estoque3Tests
         Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [Transferencia Estoques] WHERE [Código Produto] = " & Composto).Rows.Count)
     End Sub
 
-    ' J-054-115 Produtos ▸ Etiquetas de Código de Barras: a product's labels, found by its code,
+    ' Produtos ▸ Etiquetas de Código de Barras: a product's labels, found by its code,
     ' go to the label printer's spool file with its name, price, bar code and count
     <Fact>
     Public Sub EtiquetasVaoParaImpressora()

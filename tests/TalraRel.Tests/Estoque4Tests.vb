@@ -3,8 +3,8 @@ Imports System.Data
 Imports Xunit
 
 ''' <summary>
-''' The rest of the stock and finance jobs (#31): a transfer of stock to another store (J-054-114),
-''' the franchise stores' royalty invoices (J-054-123) and a quote sent by e-mail (J-054-69), each
+''' The rest of the stock and finance jobs (#31): a transfer of stock to another store,
+''' the franchise stores' royalty invoices and a quote sent by e-mail, each
 ''' from the screen's own opener, behind the licence check, on rows the test seeds (store 99341,
 ''' products 99341001.., customer 99341).
 ''' </summary>
@@ -87,7 +87,7 @@ Public Class Estoque4Tests
             End Sub)
     End Function
 
-    ' J-054-114 Produtos ▸ Transferência de Estoque entre Lojas: four of a product's ten in store 1
+    ' Produtos ▸ Transferência de Estoque entre Lojas: four of a product's ten in store 1
     ' go to the other store, whose stock rises by them, and the transfer is recorded with its number
     <Fact>
     Public Sub TransferenciaEntreLojasMoveOEstoque()
@@ -148,7 +148,7 @@ Public Class Estoque4Tests
         Return Ambiente.Consulta("SELECT [TipoTaxa], [ValorBruto], [ValorTaxa] FROM [ControleRemessaDebitoAutomatico] WHERE [CodigoLoja] = " & Loja & " ORDER BY [TipoTaxa]")
     End Function
 
-    ' J-054-123 the royalty invoices: a franchise store's sales of last month (its products, not their
+    ' The royalty invoices: a franchise store's sales of last month (its products, not their
     ' parts) give its franchise fee (5 %) and advertising fee (2,5 %) invoices for the remittance;
     ' generated again, the period's invoices are replaced, not doubled
     <Fact>
@@ -284,7 +284,7 @@ Public Class Estoque4Tests
         End Try
     End Function
 
-    ' J-054-69 Vendas ▸ Orçamento, Enviar por e-mail: a saved quote, found again, goes to its
+    ' Vendas ▸ Orçamento, Enviar por e-mail: a saved quote, found again, goes to its
     ' customer's e-mail with the quote's text and its items attached, through the SMTP server the
     ' e-mail settings name (this machine)
     <Fact>

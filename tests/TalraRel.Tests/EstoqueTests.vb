@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The stock and purchasing jobs of the Produtos menu (J-054-108..118), each opened as its menu
+''' The stock and purchasing jobs of the Produtos menu, each opened as its menu
 ''' item opens it, behind the licence check, on products, a supplier and orders the test seeds.
 ''' </summary>
 Public Class EstoqueTests
@@ -79,7 +79,7 @@ Public Class EstoqueTests
         Return relogio
     End Function
 
-    ' J-054-109 Produtos ▸ Entrada de Mercadoria: a pending purchase order for two products received
+    ' Produtos ▸ Entrada de Mercadoria: a pending purchase order for two products received
     ' with its invoice raises their stock and average cost in [Estoque], records the delivery and
     ' writes the payable; an invoice without its number is refused with the screen's message
     <Fact>
@@ -127,7 +127,7 @@ Public Class EstoqueTests
         Assert.Equal(Today.AddDays(30), CDate(conta.Rows(0)("Data Vencimento")).Date)
     End Sub
 
-    ' J-054-111 Produtos ▸ Inventário: the count of a group lists its products; the counted
+    ' Produtos ▸ Inventário: the count of a group lists its products; the counted
     ' quantities become their stock and the differences are stored under a new count number
     <Fact>
     Public Sub InventarioDoGrupoGravaDiferencas()
@@ -165,7 +165,7 @@ Public Class EstoqueTests
         t.GetType().GetMethod("txtCodigoProduto_KeyDown", Tela.Flags).Invoke(t, {campo, New KeyEventArgs(Keys.Enter)})
     End Sub
 
-    ' J-054-113 Produtos ▸ Transferência entre Estoques: more than the origin holds is refused; two
+    ' Produtos ▸ Transferência entre Estoques: more than the origin holds is refused; two
     ' units go from the central stock to the kitchen's, which gets the product; both stocks and the
     ' transfer are recorded
     <Fact>
@@ -198,7 +198,7 @@ Public Class EstoqueTests
         Assert.Equal(CDec(EstoqueCozinha), CDec(transferencia.Rows(0)("Código Estoque Destino")))
     End Sub
 
-    ' J-054-117 and J-054-112: a till's waste write-off (Desperdicio, as the till's Baixa de
+    ' A till's waste write-off (Desperdicio, as the till's Baixa de
     ' Desperdícios records it) waits for the back office; Produtos ▸ Almoxarifado lists it under
     ' DESPERDÍCIO, a further product is added, a quantity beyond its stock is refused, and saving
     ' lowers both stocks and records both issues
@@ -237,7 +237,7 @@ Public Class EstoqueTests
         Assert.True(saidas.Rows.Cast(Of DataRow)().All(Function(r) CBool(r("Almoxarifado")) AndAlso CStr(r("Motivo")) = "DESPERDÍCIO"))
     End Sub
 
-    ' J-054-116 Produtos ▸ Reajuste de Preço: a 10% rise for a group raises its products' sale
+    ' Produtos ▸ Reajuste de Preço: a 10% rise for a group raises its products' sale
     ' prices, and only theirs
     <Fact>
     Public Sub ReajusteDePrecoDoGrupo()

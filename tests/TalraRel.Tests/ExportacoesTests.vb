@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' Manutenção ▸ Exportação ▸ Digitot and Microsiga (J-054-151), behind the licence check: the
+''' Manutenção ▸ Exportação ▸ Digitot and Microsiga, behind the licence check: the
 ''' period is typed on the period screen the menu item opens, the question answered Yes, and the
 ''' files the export writes for the seeded sales of that period are read back.
 ''' </summary>
@@ -44,7 +44,7 @@ Public Class ExportacoesTests
             End Sub)
     End Function
 
-    ' J-054-151 Digitot: the menu of the metered products, and one file a day of what each meter's
+    ' Digitot: the menu of the metered products, and one file a day of what each meter's
     ' products sold (the quantity and value, and what each makes at the menu price)
     <Fact>
     Public Sub DigitotGravaCardapioEArquivoDoDia()
@@ -60,7 +60,7 @@ Public Class ExportacoesTests
         Next
     End Sub
 
-    ' J-054-151 Microsiga (model 1): one fixed-width line per sale of the period (its waiter's code
+    ' Microsiga (model 1): one fixed-width line per sale of the period (its waiter's code
     ' among them), in a file named after the period's first day
     <Fact>
     Public Sub MicrosigaGravaVendasDoPeriodo()

@@ -4,8 +4,8 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' Promoters and commissions (J-054-64), local loyalty points (J-054-65) and Fidelidade Web
-''' (J-054-66), each from its sale screen's menu item behind the licence check, and the rules they
+''' Promoters and commissions, local loyalty points and Fidelidade Web
+''', each from its sale screen's menu item behind the licence check, and the rules they
 ''' rest on through the routines those screens call, on rows the test seeds: a register in use on
 ''' this computer (its sales read through the linked server, as the screens read each register's),
 ''' promoters and waiters of store 1, loyalty customers.
@@ -161,7 +161,7 @@ Public Class FidelidadeTests
         Return CType(Membro(tela, nome), DevExpress.XtraGrid.Views.Grid.GridView)
     End Function
 
-    ' J-054-64: Controle de Promoters at the table screen: the promoter of store 1 with the credits
+    ' Controle de Promoters at the table screen: the promoter of store 1 with the credits
     ' of what he sold on the register in use, and the products he sold; F2 prints the credits on
     ' the till printer (its spool file)
     <Fact>
@@ -198,7 +198,7 @@ Public Class FidelidadeTests
         Assert.Matches("TESTE PROMOTER +5,00", impresso)
     End Sub
 
-    ' J-054-64: Controle de Comissões at the table screen: the waiter's sales and commissions on
+    ' Controle de Comissões at the table screen: the waiter's sales and commissions on
     ' the register in use; what he receives is his 10 % of the commission (200) plus his 50 % of
     ' the tips (50)
     <Fact>
@@ -238,7 +238,7 @@ Public Class FidelidadeTests
         Assert.True(servico IsNot Nothing AndAlso CBool(servico), "Cobrar Serviço: " & Convert.ToString(servico))
     End Sub
 
-    ' J-054-65: a loyalty customer with 40 points pays a counter sale at the till (PDV with NFC-e):
+    ' A loyalty customer with 40 points pays a counter sale at the till (PDV with NFC-e):
     ' the payment's Fidelidade, the customer chosen by his code, "liquidar pontos" answered yes,
     ' the operator's password and 15 points: the customer is left with 25, as the program says
     ' and his record keeps; 50 points, more than he has, are refused with their message
@@ -325,7 +325,7 @@ Public Class FidelidadeTests
         Assert.Equal(25D, CDec(Ambiente.Consulta("SELECT CAST([Pontos] AS decimal(18,4)) FROM [Clientes] WHERE [Código Cliente] = " & Cliente).Rows(0)(0)))
     End Sub
 
-    ' J-054-65: a closed receipt's points (its items' points times their quantities) credited to
+    ' A closed receipt's points (its items' points times their quantities) credited to
     ' its loyalty customer, as the end of a payment does (054's driver's receipt calls it so); a
     ' customer not in the loyalty programme gets none
     <Fact>
@@ -373,7 +373,7 @@ Public Class FidelidadeTests
         f.GetType().GetMethod("btnMenu_Continua_ItemClick", Flags).Invoke(f, {Nothing, Nothing})
     End Sub
 
-    ' J-054-66: a sale's points sent to Fidelidade Web (15 for 30,00), then Imprimir Saldo
+    ' A sale's points sent to Fidelidade Web (15 for 30,00), then Imprimir Saldo
     ' Fidelidade at the table screen: the consumer identified by CPF and the balance the service
     ' keeps for him shown
     <Fact>
@@ -390,7 +390,7 @@ Public Class FidelidadeTests
         Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [FidelidadeWebFilaReenvio] WHERE [LojaId] = " & LojaFidelidade).Rows.Count)
     End Sub
 
-    ' J-054-66: a cancelled sale's points reversed on Fidelidade Web (the balance back to 0); a
+    ' A cancelled sale's points reversed on Fidelidade Web (the balance back to 0); a
     ' second reversal finds no points left to reverse; with the service out of reach the answer
     ' sends the sale to the resend queue (as its callers queue it)
     <Fact>
@@ -410,7 +410,7 @@ Public Class FidelidadeTests
         Assert.Equal(FidelidadeWebClasses.TipoRetornoEnum.ResgatarPontoFalha_VendaMigradaFilaEnvio, TalraRel.FidelidadeWeb.EstornoPontoFidelidade(venda, Cpf))
     End Sub
 
-    ' J-054-66: with the service out of reach a sale's points wait in the resend queue, and the
+    ' With the service out of reach a sale's points wait in the resend queue, and the
     ' table screen's pending-send list shows this register with the one sale waiting
     <Fact>
     Public Sub FidelidadeWebForDoArFicaPendente()

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The finance jobs of the Financeiro menu (J-054-119..123), each opened as its menu item opens it,
+''' The finance jobs of the Financeiro menu, each opened as its menu item opens it,
 ''' behind the licence check, on a financial account, bills and receipts the test seeds.
 ''' </summary>
 Public Class FinanceiroTests
@@ -104,7 +104,7 @@ Public Class FinanceiroTests
         Return mensagens
     End Function
 
-    ' J-054-119 Financeiro ▸ Calendário Contas a Pagar: a bill due today is paid from a financial
+    ' Financeiro ▸ Calendário Contas a Pagar: a bill due today is paid from a financial
     ' account; it is marked paid and the payment is in the account's cash book
     <Fact>
     Public Sub ContaPagaPeloCalendarioEntraNoLivroCaixa()
@@ -131,7 +131,7 @@ Public Class FinanceiroTests
         Assert.False(CBool(Ambiente.Consulta("SELECT [Pagamento] FROM [Contas a Pagar] WHERE [N Controle] = " & controle).Rows(0)(0)))
     End Sub
 
-    ' J-054-122 Financeiro ▸ Débito Automático: the store's royalty invoice goes into a FEBRABAN
+    ' Financeiro ▸ Débito Automático: the store's royalty invoice goes into a FEBRABAN
     ' remittance file for the chosen account (header A, detail E, file control J, trailer Z) and is marked sent
     <Fact>
     Public Sub RemessaDeDebitoAutomaticoTemCabecalhoDetalhesERodape()
@@ -176,7 +176,7 @@ Public Class FinanceiroTests
         Assert.True(CBool(Ambiente.Consulta("SELECT [RemessaGerada] FROM [ControleRemessaDebitoAutomatico] WHERE [CodigoLoja] = " & LojaFranquia).Rows(0)(0)))
     End Sub
 
-    ' J-054-121 Financeiro ▸ Livro Caixa: a withdrawal marked as a transfer goes out of one account
+    ' Financeiro ▸ Livro Caixa: a withdrawal marked as a transfer goes out of one account
     ' and into the account chosen as its destination
     <Fact>
     Public Sub TransferenciaEntreContasNoLivroCaixa()
@@ -211,7 +211,7 @@ Public Class FinanceiroTests
         Assert.Equal(100D, CDec(livro.Rows(1)("Entrada")))
     End Sub
 
-    ' J-054-120 Financeiro ▸ Calendário Recebimentos: cash cannot be compensated (the program says
+    ' Financeiro ▸ Calendário Recebimentos: cash cannot be compensated (the program says
     ' so); a cheque due today is compensated, marked so, and enters its deposit account's cash book
     <Fact>
     Public Sub RecebimentoCompensadoEntraNoLivroCaixa()
@@ -242,7 +242,7 @@ Public Class FinanceiroTests
         Assert.Equal(1, livro.Rows.Count)
     End Sub
 
-    ' J-054-123 royalty bank slips (report 8, Taxa de Franquia ▸ Imprime Boleto): the slip for the
+    ' Royalty bank slips (report 8, Taxa de Franquia ▸ Imprime Boleto): the slip for the
     ' store's fees goes to CobreBemX, whose licence (the vendor's file for the bank account) cannot
     ' be had, so the job ends with the program's own message and records no receivable
     <Fact>

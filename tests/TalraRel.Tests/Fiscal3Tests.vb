@@ -26,7 +26,7 @@ Public Class Fiscal3Tests
         Tela.Fim()
     End Sub
 
-    ' J-054-105: the SPED PIS/COFINS pre-file of February 2013 (report 86's screen) holds the
+    ' The SPED PIS/COFINS pre-file of February 2013 (report 86's screen) holds the
     ' store's 0000 and the NF-e issued that month as its C100
     <Fact>
     Public Sub SpedPisCofinsDoMes()
@@ -84,7 +84,7 @@ Public Class Fiscal3Tests
         Return textos
     End Function
 
-    ' J-054-107: Manutenção > Atualizar Lei De Olho No Imposto finds on the vendor's FTP site
+    ' Manutenção > Atualizar Lei De Olho No Imposto finds on the vendor's FTP site
     ' (www.vendor.example, its stand-in on this machine) a version newer than the table's, downloads
     ' the script of the store's state and runs it: [OlhoNoImpostoNova] holds its rows and version;
     ' run again, the screen says the rates are up to date
@@ -113,7 +113,7 @@ Public Class Fiscal3Tests
         Assert.Equal({"Alíquotas de impostos atualizados, validade até 31/12/2026. Realizar atualização após esta data."}, segunda)
     End Sub
 
-    ' J-054-96 with J-061-3: TEF ADM of a sales screen with a DLL TEF (SiTef) chosen in the
+    ' TEF ADM of a sales screen with a DLL TEF (SiTef) chosen in the
     ' settings, as the counter's item hands it on: the operator's password is taken and the SiTef
     ' client library's administrative menu cancels a credit card sale it approved and that was
     ' confirmed (its NSU and amount typed, the cancellation confirmed with Yes): the library holds
@@ -152,7 +152,7 @@ Public Class Fiscal3Tests
         Assert.Equal({"CANCELAMENTO", "25,00", "CONFIRMADA"}, cancelamento.Skip(1).Take(3))
     End Sub
 
-    ' J-054-97/98: Leitura X from the counter sales screen's fiscal menu (its item hands on to
+    ' Leitura X from the counter sales screen's fiscal menu (its item hands on to
     ' RelatorioLeituraX) with a Bematech ECF: asked and confirmed, the X reading first checks the
     ' ECF's serial against the licence file, which is absent here: the program refuses with its
     ' own messages and nothing reaches the printer
@@ -179,7 +179,7 @@ Public Class Fiscal3Tests
         Assert.Equal(antes, If(File.Exists("BemaFI32.txt"), File.ReadAllText("BemaFI32.txt"), ""))
     End Sub
 
-    ' J-054-99: the SAT check the sales screen selector makes before a sale in SAT mode: the SAT
+    ' The SAT check the sales screen selector makes before a sale in SAT mode: the SAT
     ' (the device stand-in, activated as its installation leaves it) answers its operational
     ' status, unblocked, and its serial number becomes the register's fiscal device serial
     <Fact>
@@ -205,7 +205,7 @@ Public Class Fiscal3Tests
         Assert.Equal("900000001", serie)
     End Sub
 
-    ' J-054-102: Lançar Nota Manual of the counter sales screen at the till (PDV with NFC-e, on
+    ' Lançar Nota Manual of the counter sales screen at the till (PDV with NFC-e, on
     ' register 30 opened today): with the operator's password the counter closes for the manual
     ' note block, and the selector's reopening (FrmVendaBalcao with lancamentoManual) opens the
     ' counter for manual notes, its title saying so (the ECF's alert line stays hidden with NFC-e)

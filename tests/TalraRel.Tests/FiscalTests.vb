@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The fiscal jobs (J-054-96..107) on store 1's NFC-e settings and rows the tests seed, put back
+''' The fiscal jobs on store 1's NFC-e settings and rows the tests seed, put back
 ''' after each test.
 ''' </summary>
 Public Class FiscalTests
@@ -27,8 +27,8 @@ Public Class FiscalTests
         Tela.Fim()
     End Sub
 
-    ' J-012-19: the numbers voided through the library's NotaFiscalNFCe.InutilizarNotasNFCe
-    ' J-054-100: numbers 7 to 9 of NFC-e series 1 voided from the voiding screen (the touch
+    ' The numbers voided through the library's NotaFiscalNFCe.InutilizarNotasNFCe
+    ' Numbers 7 to 9 of NFC-e series 1 voided from the voiding screen (the touch
     ' counter's Caixa menu opener): FiscalManager (the stand-in on its default address and
     ' folder) answers SEFAZ's 102, the screen says so and the current number is moved past them
     <Fact>
@@ -76,7 +76,7 @@ Public Class FiscalTests
         Assert.Equal({"Motivo da inutilização em branco !"}, mensagens)
     End Sub
 
-    ' J-054-101: an NF-e the NF-e screen logged, found by its number on the query screen (as its
+    ' An NF-e the NF-e screen logged, found by its number on the query screen (as its
     ' menu item opens it once the operator's password is taken) and cancelled from its row with
     ' the operator's reason: the note is cancelled in the till's log and the list reloaded
     <Fact>
@@ -117,9 +117,9 @@ Public Class FiscalTests
         End Try
     End Sub
 
-    ' J-054-103: the SINTEGRA file of February 2013 (report 35's screen) for the store: its
+    ' The SINTEGRA file of February 2013 (report 35's screen) for the store: its
     ' heading records (10, 11) and its closing one (90) with the store's CNPJ
-    ' J-069-6: written by ProcPAF's Frm_Vendas_Periodo (FrmSintegra), as the screen hands it on
+    ' Written by ProcPAF's Frm_Vendas_Periodo (FrmSintegra), as the screen hands it on
     <Fact>
     Public Sub SintegraDoMes()
         ' the licence holder's data, as a passed licence check leaves it
@@ -145,9 +145,9 @@ Public Class FiscalTests
         Assert.Contains(linhas, Function(l) l.StartsWith("90" & cnpj))
     End Sub
 
-    ' J-054-104: the SPED Fiscal file of February 2013 (report 85's screen, profile A as it
+    ' The SPED Fiscal file of February 2013 (report 85's screen, profile A as it
     ' opens) holds the store's 0000 and the NF-e the screen issued that month as its C100
-    ' J-069-6: written by ProcPAF's Frm_Vendas_Periodo (FrmEFD), as the screen hands it on
+    ' Written by ProcPAF's Frm_Vendas_Periodo (FrmEFD), as the screen hands it on
     <Fact>
     Public Sub SpedFiscalDoMesComC100()
         Ambiente.Consulta("DELETE FROM [ECF Log] WHERE [nf-e] = 1 AND [coo] = 93042")

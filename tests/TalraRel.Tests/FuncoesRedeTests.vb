@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The till's network, TEF and helper functions (J-054-156), each as the sale screens' function
+''' The till's network, TEF and helper functions, each as the sale screens' function
 ''' codes call it (037 the calculator, 060 the TEF's VPN, 061 the ping of the TEF, 096 the
 ''' remote-access application), behind the licence check, on a till whose ECF is in use with a
 ''' dedicated TEF it is licensed for. The VPN client and the remote-access application are
@@ -35,7 +35,7 @@ Public Class FuncoesRedeTests
         Tela.Fim()
     End Sub
 
-    ' J-054-156 (037): the calculator adds and multiplies what is typed on it
+    ' Function 037: the calculator adds and multiplies what is typed on it
     <Fact>
     Public Sub CalculadoraSomaEMultiplica()
         Dim total As String = ""
@@ -51,7 +51,7 @@ Public Class FuncoesRedeTests
         Assert.Equal("84,00", total)
     End Sub
 
-    ' J-054-156 (060): the TEF's VPN client is started from where the settings leave it (here the
+    ' Function 060: the TEF's VPN client is started from where the settings leave it (here the
     ' code's own default, a path with spaces)
     <Fact>
     Public Sub VpnDoTefIniciada()
@@ -63,7 +63,7 @@ Public Class FuncoesRedeTests
         Assert.True(Espera(registro))
     End Sub
 
-    ' J-054-156 (061): the TEF's address in the settings ([TEF Dedicado] IP, this machine here) is
+    ' Function 061: the TEF's address in the settings ([TEF Dedicado] IP, this machine here) is
     ' pinged four times, and the function ends when the ping does
     <Fact>
     Public Sub PingDoTefNoEnderecoDasConfiguracoes()
@@ -80,7 +80,7 @@ Public Class FuncoesRedeTests
         Assert.True((Date.Now - inicio).TotalSeconds >= 3)
     End Sub
 
-    ' J-054-156 (096): the remote-access application the settings name ([Aplicativo Remoto]
+    ' Function 096: the remote-access application the settings name ([Aplicativo Remoto]
     ' Caminho; the code's default is a program of another maker, not on this machine) is started
     ' with its arguments (the default Main)
     <Fact>

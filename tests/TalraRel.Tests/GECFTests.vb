@@ -119,7 +119,7 @@ Public Class GECFTests
         Return principal
     End Function
 
-    ' J-012-16 with J-044-1 in G-ECF mode: the till's table bill, paid in cash, is queued for the
+    ' In G-ECF mode: the till's table bill, paid in cash, is queued for the
     ' manager (FinallyPagamento's GravaBancoGECF, 0001) and the manager's loop prints it on the ECF
     ' and ends it ([G-ECF Realizados] with the COO and the ECF's series); then a command other than
     ' a sale, the ECF's CNPJ the till asks for (0018; the management report and the cancellation

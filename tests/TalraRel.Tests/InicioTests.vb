@@ -24,7 +24,7 @@ Public Class InicioTests
         Licenca_Office = guardados(0) : Config.CaixaNumero = guardados(1) : Config.TerminalNumero = guardados(2)
     End Sub
 
-    ' J-054-2: a licence record that is not this machine's is refused before any flag is set
+    ' A licence record that is not this machine's is refused before any flag is set
     <Fact>
     Public Sub LicencaDeOutraMaquinaRecusada()
         ' before any licence check has passed
@@ -36,7 +36,7 @@ Public Class InicioTests
         Assert.False(Licenca_Office)
     End Sub
 
-    ' J-054-1, J-054-4, J-054-5: configuration, sign-in, then the main window as its constructor
+    ' Configuration, sign-in, then the main window as its constructor
     ' leaves it after the licence check
     <Fact>
     Public Sub PrincipalAbreComOperadorEMenus()

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' Manutenção ▸ Licenças and Sobre (J-054-154; the till's functions 097 and 106 open the same
+''' Manutenção ▸ Licenças and Sobre (the till's functions 097 and 106 open the same
 ''' screens), behind the licence check: what the passed check left is shown.
 ''' </summary>
 Public Class LicencasSobreTests
@@ -16,7 +16,7 @@ Public Class LicencasSobreTests
         Tela.Fim()
     End Sub
 
-    ' J-054-154 Licenças: the licence's owner, this computer's disk key and terminal, and the
+    ' Licenças: the licence's owner, this computer's disk key and terminal, and the
     ' modules licensed (here the back office), grouped in the grid
     <Fact>
     Public Sub LicencasListaDadosEModulos()
@@ -36,7 +36,7 @@ Public Class LicencasSobreTests
         Assert.Equal("Sim", valor("Office", "Retaguarda"))
     End Sub
 
-    ' J-054-154 Sobre: the version and the store's CNPJ
+    ' Sobre: the version and the store's CNPJ
     <Fact>
     Public Sub SobreMostraVersaoECnpj()
         Dim cnpj = FuncoesDados.UsarCLS.ConfigCNPJ

@@ -18,7 +18,7 @@ Public Class MenuFiscalCaixaTests
         Tela.Fim()
     End Sub
 
-    ' J-036-4 (Movimento por ECF): the ECF chosen among [ECFs] and a day give the ECF's movement
+    ' Movimento por ECF: the ECF chosen among [ECFs] and a day give the ECF's movement
     ' file (R01 with the ECF's serial), written to C:\Ms\SelleRioNet\PAF
     <Fact>
     Public Sub MovimentoPorEcfEmArquivo()

@@ -124,7 +124,7 @@ Public Class MesasTests
         Assert.Equal(73, CInt(agrupada.Rows(0)("Numero Sequencia")))
     End Sub
 
-    ' J-012-10: the production print job built as a spool file by the library (ImprimirPedidos)
+    ' The production print job built as a spool file by the library (ImprimirPedidos)
     ' the order's slip for the kitchen goes to the spool with the kitchen's item, which is then marked
     ' printed; the bar's item waits for its own point, and a second print finds nothing new
     <Fact>

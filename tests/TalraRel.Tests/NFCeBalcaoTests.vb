@@ -127,8 +127,8 @@ Public Class NFCeBalcaoTests
         End Using
     End Function
 
-    ' J-012-19: the NFC-e issued through the library's NotaFiscalNFCe.EmitirNFCe
-    ' J-054-51/52 in PDV mode with NFC-e: the counter sale paid in cash (20,00 on 11,50) gets its note
+    ' The NFC-e issued through the library's NotaFiscalNFCe.EmitirNFCe
+    ' In PDV mode with NFC-e: the counter sale paid in cash (20,00 on 11,50) gets its note
     ' authorised by SEFAZ through FiscalManager (100), signed with the store's certificate; the note is
     ' in the till's fiscal log, the items left the open table for the sold products under the sale,
     ' and the cash is in the register's receipts

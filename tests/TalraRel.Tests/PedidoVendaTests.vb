@@ -47,7 +47,7 @@ Public Class PedidoVendaTests
         Application.DoEvents()
     End Sub
 
-    ' J-054-70 Vendas ▸ Pedido: the customer found by phone and two products typed with their
+    ' Vendas ▸ Pedido: the customer found by phone and two products typed with their
     ' quantities make an open order, issued as a DAV, with its items in [pedido]/[pedido_item];
     ' saved (F5) with no delivery address it asks first and keeps the order on screen, saved as a
     ' pickup it is kept and the screen cleared
@@ -92,7 +92,7 @@ Public Class PedidoVendaTests
         Assert.Equal({3D, 3D}, itens.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(1))))
     End Sub
 
-    ' J-054-71 Vendas ▸ Faturar Pedido: a released order found by its number shows its items and
+    ' Vendas ▸ Faturar Pedido: a released order found by its number shows its items and
     ' can be invoiced; invoicing it issues its notes (the store's printed NFD, as it issues no
     ' NF-e), shows them and closes the order
     <Fact>

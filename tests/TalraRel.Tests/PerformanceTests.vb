@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The card screen's performance test (J-054-156, function 008) at the till with NFC-e, on register
+''' The card screen's performance test (function 008) at the till with NFC-e, on register
 ''' 56 and cards of its own, with products 1 to 5 of store 1 as the test asks for (sold by fractions),
 ''' the store's notes as NFCeBalcaoTests sets them and receiving allowed without the products'
 ''' slip ([Permitir Receber Sem Imprimir Produtos]), which the timer's run does not print.
@@ -53,7 +53,7 @@ Public Class PerformanceTests
                           "DELETE FROM [Produto] WHERE [Nº Caixa] = " & Caixa & "; DELETE FROM [ECF Log Local] WHERE [nº caixa] = '" & Caixa & "'; DELETE FROM [ECF Item Log Local] WHERE [Nº Caixa] = " & Caixa)
     End Sub
 
-    ' J-054-156 (008): the performance test, from the card screen's function 008 with the operator's
+    ' Function 008: the performance test, from the card screen's function 008 with the operator's
     ' password, the first card and products 1 to 5 asked for: its timer sells the five products on
     ' card 99561, closes the account and its payment screen pays it at random in cash or by the AMEX
     ' card, its note authorised, then the same on 99562; Esc ends it. Both sales were received in

@@ -39,7 +39,7 @@ Public Class ProcedimentosFiltrosTests
         Application.DoEvents()
     End Sub
 
-    ' J-054-9 Cadastros ▸ CFOP: the search finds by part of the name, and by the whole code
+    ' Cadastros ▸ CFOP: the search finds by part of the name, and by the whole code
     <Fact>
     Public Sub CfopFiltraPeloCriterio()
         Ambiente.Consulta("INSERT INTO [CFOP] ([Código CFOP], [Nome CFOP], [FinalidadeNFe]) VALUES ('9.126', 'TESTE I26 VENDA DE BRINDE', 1), ('9.127', 'TESTE I26 DEVOLUCAO', 4)")

@@ -50,7 +50,7 @@ Public Class ProcedimentosGravacaoTests
         Application.DoEvents()
     End Sub
 
-    ' J-054-28 Produtos ▸ Produtos, Pesquisar: the list shows the store's products whose name, group
+    ' Produtos ▸ Produtos, Pesquisar: the list shows the store's products whose name, group
     ' or code (the criterion chosen) matches what is typed, and no other
     <Fact>
     Public Sub ProdutosFiltradosPeloCriterio()
@@ -106,7 +106,7 @@ Public Class ProcedimentosGravacaoTests
         Assert.Equal({"TESTE I26B MODELO"}, filtrados)
     End Sub
 
-    ' J-054-69 Vendas ▸ Orçamento, Aprovar: a saved quote approved becomes a sales order of the
+    ' Vendas ▸ Orçamento, Aprovar: a saved quote approved becomes a sales order of the
     ' quote with its items and total, which the order reads back with its status history
     <Fact>
     Public Sub OrcamentoAprovadoViraPedido()

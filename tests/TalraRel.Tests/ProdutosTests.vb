@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The registers of the Produtos menu (J-054-28..36), each opened as its menu item opens it,
+''' The registers of the Produtos menu, each opened as its menu item opens it,
 ''' behind the licence check, on rows the test seeds.
 ''' </summary>
 Public Class ProdutosTests
@@ -32,7 +32,7 @@ Public Class ProdutosTests
         CType(Tela.Membro(o, nome), Control).Text = texto
     End Sub
 
-    ' J-054-28 Produtos ▸ Produtos: a new product with its price and tax codes is saved in
+    ' Produtos ▸ Produtos: a new product with its price and tax codes is saved in
     ' [Estoque] of the store and shows in the screen's list
     <Fact>
     Public Sub ProdutoNovoGravadoComPrecoETributos()
@@ -70,7 +70,7 @@ Public Class ProdutosTests
         Assert.Equal("07", CStr(linha.Rows(0)("CST_PIS")))
     End Sub
 
-    ' J-054-33 Produtos ▸ Grupos e Subgrupos: a new group of the store is saved
+    ' Produtos ▸ Grupos e Subgrupos: a new group of the store is saved
     <Fact>
     Public Sub GrupoNovoGravado()
         Dim mensagens = Tela.Abre(Of FRM_Cadastro_Grupo_Subgrupo)(
@@ -87,7 +87,7 @@ Public Class ProdutosTests
         Assert.Equal(1, CInt(linha.Rows(0)("Loja")))
     End Sub
 
-    ' J-054-34 Produtos ▸ Unidades: a new unit of measure is saved
+    ' Produtos ▸ Unidades: a new unit of measure is saved
     <Fact>
     Public Sub UnidadeNovaGravada()
         Dim mensagens = Tela.Abre(Of FRM_Cadastro_Unidade)(
@@ -102,7 +102,7 @@ Public Class ProdutosTests
         Assert.Equal("I27", CStr(Ambiente.Consulta("SELECT [unidade] FROM [Unidades] WHERE [descricao] = 'TESTE I27 UNIDADE'").Rows(0)(0)))
     End Sub
 
-    ' J-054-36 Produtos ▸ Fidelidade Web: the store's offers and balance message are saved; an offer
+    ' Produtos ▸ Fidelidade Web: the store's offers and balance message are saved; an offer
     ' without points is refused with the screen's message
     <Fact>
     Public Sub FidelidadeWebOfertaGravada()

@@ -3,7 +3,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports Xunit
 
 ''' <summary>
-''' More reports of Relatórios ▸ Descritivos (J-054-124..148), opened from FRM_Relatorios by their
+''' More reports of Relatórios ▸ Descritivos, opened from FRM_Relatorios by their
 ''' number as RelatoriosTests does, behind the licence check, on rows each test seeds.
 ''' </summary>
 Public Class Relatorios2Tests
@@ -89,7 +89,7 @@ Public Class Relatorios2Tests
         Return CType(Tela.Membro(t, grade), GridView).GetRowCellValue(linha, campo)
     End Function
 
-    ' J-054-133 report 20, Compras de Produtos (Pedidos Entregues): each delivered item of the period
+    ' Report 20, Compras de Produtos (Pedidos Entregues): each delivered item of the period
     ' with its price, value and taxes; not a deleted one
     <Fact>
     Public Sub Relatorio20PedidosEntregues()
@@ -111,7 +111,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-137 report 84, Produtos Happy Hour por Hora: the happy-hour sales of the period by hour of
+    ' Report 84, Produtos Happy Hour por Hora: the happy-hour sales of the period by hour of
     ' the chosen subgroups; not a sale out of happy hour
     <Fact>
     Public Sub Relatorio84HappyHourPorHora()
@@ -131,7 +131,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-137 report 83, Produtos Vendidos por Setor: the quantities sold in the period by the
+    ' Report 83, Produtos Vendidos por Setor: the quantities sold in the period by the
     ' checked sectors; not those of a sector unchecked on the screen
     <Fact>
     Public Sub Relatorio83VendasPorSetor()
@@ -159,7 +159,7 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Tributo], [Imposto], [CFOP], [CST], [NFCe], [Loja], [Nº Caixa], [Período], [Data Caixa], [Composição]) VALUES (" & valores & ", 1, 9332, 'NOITE', '" & Dia & "', 0)")
     End Sub
 
-    ' J-054-141 report 87, Registro Analítico do Movimento Diário: the day's NFC-e sales of the till by
+    ' Report 87, Registro Analítico do Movimento Diário: the day's NFC-e sales of the till by
     ' tax situation, CFOP, CST and rate, with their total, ICMS base and tax; not a receipt of another kind
     <Fact>
     Public Sub Relatorio87RegistroAnalitico()
@@ -184,7 +184,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-141 report 82, Combos Vendidos: the combos of the chosen list sold in the period, how many,
+    ' Report 82, Combos Vendidos: the combos of the chosen list sold in the period, how many,
     ' at what price and discount; not one sold on another day
     <Fact>
     Public Sub Relatorio82CombosVendidos()
@@ -207,7 +207,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-140 report 81, Venda Sintética: each product sold in the period with its quantity, price,
+    ' Report 81, Venda Sintética: each product sold in the period with its quantity, price,
     ' total and share, and the period's receipts, average ticket, cash drops and what is left; the
     ' store areas listed for its filter by their description, after the blank one
     <Fact>
@@ -241,7 +241,7 @@ Public Class Relatorios2Tests
         Assert.Contains("TESTE REL2 SALAO", areas)
     End Sub
 
-    ' J-054-139 report 67, Mapa Resumo ECF: the store's Z reduction of the day with its grand total,
+    ' Report 67, Mapa Resumo ECF: the store's Z reduction of the day with its grand total,
     ' gross sale, cancellations, discounts, net sale and its ICMS rate with base and tax
     <Fact>
     Public Sub Relatorio67MapaResumoECF()
@@ -264,7 +264,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-138 report 92, Consumo de Clientes Detalhado: a customer's fiscal receipts of the period,
+    ' Report 92, Consumo de Clientes Detalhado: a customer's fiscal receipts of the period,
     ' their value, value less the discount, net value, visits and last visit; not a receipt of another day
     <Fact>
     Public Sub Relatorio92ConsumoDetalhado()
@@ -287,7 +287,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-139 report 65, Listagem de Cupons: a double click on a receipt of the list opens the
+    ' Report 65, Listagem de Cupons: a double click on a receipt of the list opens the
     ' closed tills' receipts window on it, with its total and customer
     <Fact>
     Public Sub Relatorio65DuploCliqueMostraOCupom()
@@ -331,7 +331,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-136 report 32, Sangrias: the day's cash drops of the store with their creditor and value;
+    ' Report 32, Sangrias: the day's cash drops of the store with their creditor and value;
     ' not a receipt of the same till
     <Fact>
     Public Sub Relatorio32Sangrias()
@@ -350,7 +350,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-136 report 38, Pedidos Reimpressos: a bill printed again in the period, by whom and when
+    ' Report 38, Pedidos Reimpressos: a bill printed again in the period, by whom and when
     <Fact>
     Public Sub Relatorio38PedidosReimpressos()
         Ambiente.Consulta("INSERT INTO [Contas Reimpressas] ([Data Caixa], [Período], [Operador], [Data/Hora Reimpressão], [Nº Cupom], [Valor], [Código Loja]) VALUES ('" & Dia & "', 'NOITE', 'TESTE REL2 CAIXA', '" & Dia & " 21:30', 93238, 77, 1)")
@@ -366,7 +366,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-136 report 39, Contas Canceladas: a bill cancelled in the period with its reason, value
+    ' Report 39, Contas Canceladas: a bill cancelled in the period with its reason, value
     ' and customer
     <Fact>
     Public Sub Relatorio39ContasCanceladas()
@@ -383,7 +383,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-137 report 54, Produtos por Atendente: what each attendant sold in the period, not the
+    ' Report 54, Produtos por Atendente: what each attendant sold in the period, not the
     ' parts of a composed product
     <Fact>
     Public Sub Relatorio54ProdutosPorAtendente()
@@ -402,7 +402,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-124 report 12, CMV: a product's sales of the period at the cost of the sale, its cost
+    ' Report 12, CMV: a product's sales of the period at the cost of the sale, its cost
     ' share and contribution margin
     <Fact>
     Public Sub Relatorio12CMV()
@@ -424,7 +424,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-134 report 21, Contas a Pagar: the bills due in the period with their creditor and value;
+    ' Report 21, Contas a Pagar: the bills due in the period with their creditor and value;
     ' not a deleted one
     <Fact>
     Public Sub Relatorio21ContasAPagar()
@@ -442,7 +442,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-134 report 23, Estoque Geral: a product of the store with its stock and the stock's value
+    ' Report 23, Estoque Geral: a product of the store with its stock and the stock's value
     ' at its purchase price
     <Fact>
     Public Sub Relatorio23EstoqueGeral()
@@ -459,7 +459,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-134 report 25, Produtos Compostos e Processados: the store's composed products, not a
+    ' Report 25, Produtos Compostos e Processados: the store's composed products, not a
     ' plain one
     <Fact>
     Public Sub Relatorio25ProdutosCompostos()
@@ -475,7 +475,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-134 report 41, Listagem de Inventário: a stock count of the period with what was counted,
+    ' Report 41, Listagem de Inventário: a stock count of the period with what was counted,
     ' the stock and the difference; not a count of another day
     <Fact>
     Public Sub Relatorio41Inventario()
@@ -495,7 +495,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-134 report 43, Transferência entre Estoques: the product moved between the store's stock
+    ' Report 43, Transferência entre Estoques: the product moved between the store's stock
     ' rooms in the period, summed; not a movement that is no transfer
     <Fact>
     Public Sub Relatorio43TransferenciaEntreEstoques()
@@ -514,7 +514,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-136 report 50, Fechamentos Recebidos: a till closing received from the store in the period
+    ' Report 50, Fechamentos Recebidos: a till closing received from the store in the period
     <Fact>
     Public Sub Relatorio50FechamentosRecebidos()
         Ambiente.Consulta("INSERT INTO [Fechamentos Recebidos] ([Nº Caixa], [Nº Fechamento], [Loja], [Data Caixa], [Período]) VALUES (9332, 9350, 1, '" & Dia & "', 'NOITE')")
@@ -530,7 +530,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-134 report 48, Giro de Mesas: how many times a table turned in the period and what it
+    ' Report 48, Giro de Mesas: how many times a table turned in the period and what it
     ' billed, by till
     <Fact>
     Public Sub Relatorio48GiroDeMesas()
@@ -551,7 +551,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-134 report 22, Contas a Pagar Mensal: the year's bills of an account, month by month,
+    ' Report 22, Contas a Pagar Mensal: the year's bills of an account, month by month,
     ' with the year's total
     <Fact>
     Public Sub Relatorio22ContasAPagarMensal()
@@ -572,7 +572,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-126 report 6, Fluxo de Caixa: a day of the period with what is to be received (the card
+    ' Report 6, Fluxo de Caixa: a day of the period with what is to be received (the card
     ' payments not yet cleared) and to be paid (the open bills), day by day
     <Fact>
     Public Sub Relatorio6FluxoDeCaixa()
@@ -592,7 +592,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-135 report 31, Descontos: the day's discounts of a reason, summed in the total column
+    ' Report 31, Descontos: the day's discounts of a reason, summed in the total column
     <Fact>
     Public Sub Relatorio31Descontos()
         For Each desconto In {"5", "7"}
@@ -608,7 +608,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-137 report 74, Vendas de Produtos e Adicionais: the extras sold with a product in the
+    ' Report 74, Vendas de Produtos e Adicionais: the extras sold with a product in the
     ' period, summed
     <Fact>
     Public Sub Relatorio74ProdutosEAdicionais()
@@ -628,7 +628,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-142 report 79, Clientes com Devolução em Atraso: the customer of a loan order returned after
+    ' Report 79, Clientes com Devolução em Atraso: the customer of a loan order returned after
     ' the agreed day, with the days late; not one returned in time
     <Fact>
     Public Sub Relatorio79DevolucaoAtrasada()
@@ -648,7 +648,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-134 report 42, Transferência entre Lojas (listed with the multi-store licence): the stock
+    ' Report 42, Transferência entre Lojas (listed with the multi-store licence): the stock
     ' the ticked store sent to another in the period, summed; not a move between its own stock rooms
     <Fact>
     Public Sub Relatorio42TransferenciaEntreLojas()
@@ -671,7 +671,7 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-126 report 90, Débito Automático (listed with its licence): the franchise fee sent to the
+    ' Report 90, Débito Automático (listed with its licence): the franchise fee sent to the
     ' bank from the ticked account, by remittance date, with its document, value and sales period
     <Fact>
     Public Sub Relatorio90DebitoAutomatico()

@@ -3,7 +3,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports Xunit
 
 ''' <summary>
-''' The rest of the reports of Relatórios ▸ Descritivos (J-054-124..148), opened from FRM_Relatorios by
+''' The rest of the reports of Relatórios ▸ Descritivos, opened from FRM_Relatorios by
 ''' their number as RelatoriosTests does, behind the licence check, on rows each test seeds.
 ''' </summary>
 Public Class Relatorios3Tests
@@ -82,7 +82,7 @@ Public Class Relatorios3Tests
         Return CType(Tela.Membro(t, grade), GridView).GetRowCellValue(linha, campo)
     End Function
 
-    ' J-054-135 report 26, Lista de Observações: each note of the register with its subgroup
+    ' Report 26, Lista de Observações: each note of the register with its subgroup
     <Fact>
     Public Sub Relatorio26Observacoes()
         Ambiente.Consulta("INSERT INTO [Observações] ([Código Observação], [Observação], [Subgrupo]) VALUES (99326, 'TESTE REL3 SEM CEBOLA', 'LANCHES')")
@@ -96,7 +96,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-135 report 47, Estoque Auxiliar de Produtos: a product's main stock, and its total with
+    ' Report 47, Estoque Auxiliar de Produtos: a product's main stock, and its total with
     ' what its auxiliary stock rooms hold
     <Fact>
     Public Sub Relatorio47EstoqueAuxiliar()
@@ -113,7 +113,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-141 report 60, Listagem de Funcionários: the store's employees with sector, role and phone
+    ' Report 60, Listagem de Funcionários: the store's employees with sector, role and phone
     <Fact>
     Public Sub Relatorio60Funcionarios()
         Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Loja], [Setor], [Cargo], [Telefone]) VALUES (99360, 'TESTE REL3 COZINHEIRO', 1, 'COZINHA', 'CHEF', '5550360')")
@@ -128,7 +128,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-137 report 78, Listagem de Itens com Número de Identificação: the store's numbered items
+    ' Report 78, Listagem de Itens com Número de Identificação: the store's numbered items
     ' with their product and status
     <Fact>
     Public Sub Relatorio78ItensComNumeroDeIdentificacao()
@@ -145,7 +145,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-124 report 7, Venda de Produtos por Terminal: the quantity of a product sold in the period
+    ' Report 7, Venda de Produtos por Terminal: the quantity of a product sold in the period
     ' on the store's terminals, summed; not what a till (terminal 32 and above) rang up
     <Fact>
     Public Sub Relatorio7VendasPorTerminal()
@@ -162,7 +162,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-124 report 30, Venda por Setor: the day's sales by sector (counter, card, table, delivery)
+    ' Report 30, Venda por Setor: the day's sales by sector (counter, card, table, delivery)
     ' and their total
     <Fact>
     Public Sub Relatorio30VendasPorSetor()
@@ -182,7 +182,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-143 report 91, Pedidos Online: the period's receipts of an online-order integration with
+    ' Report 91, Pedidos Online: the period's receipts of an online-order integration with
     ' its name and commission on the total; not a receipt of the till that came from no integration
     <Fact>
     Public Sub Relatorio91PedidosOnline()
@@ -203,7 +203,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-127 report 4, Resumo do Movimento: the period's product sales by group, without their
+    ' Report 4, Resumo do Movimento: the period's product sales by group, without their
     ' parts, in the summary's groups section
     <Fact>
     Public Sub Relatorio4ResumoDoMovimento()
@@ -221,7 +221,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-136 report 29, Consumo de Clientes: what a customer consumed in the period, summed
+    ' Report 29, Consumo de Clientes: what a customer consumed in the period, summed
     <Fact>
     Public Sub Relatorio29ConsumoDeClientes()
         Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone]) VALUES (993329, 1, 'TESTE REL3 MARIA', '5550329')")
@@ -239,7 +239,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-136 report 28, Contas Assinadas: a customer's signed-tab account in the period, detailed:
+    ' Report 28, Contas Assinadas: a customer's signed-tab account in the period, detailed:
     ' its balance brought forward, its credits and its debits
     <Fact>
     Public Sub Relatorio28ContasAssinadas()
@@ -260,7 +260,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-128 report 70, DRE: the bills paid in the year under a level-2 account of a DRE group,
+    ' Report 70, DRE: the bills paid in the year under a level-2 account of a DRE group,
     ' month by month, with the year's total; not an unpaid one
     <Fact>
     Public Sub Relatorio70DRE()
@@ -282,7 +282,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-136 report 33, Consumo de Clientes por Produto: the product typed by its code (Enter finds
+    ' Report 33, Consumo de Clientes por Produto: the product typed by its code (Enter finds
     ' its name), then who consumed it in the period, how much and for what value
     <Fact>
     Public Sub Relatorio33ConsumoPorProduto()
@@ -305,7 +305,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-129 report 10, Movimentação Financeira: the chosen account's entries of the period in the
+    ' Report 10, Movimentação Financeira: the chosen account's entries of the period in the
     ' cash book, with what came in and went out; not a deleted entry
     <Fact>
     Public Sub Relatorio10MovimentacaoFinanceira()
@@ -327,7 +327,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-130 report 34, Listagem de Pontos por Franquia (listed with the multi-store licence): the
+    ' Report 34, Listagem de Pontos por Franquia (listed with the multi-store licence): the
     ' points the ticked store got in the period, with their reason
     <Fact>
     Public Sub Relatorio34PontosPorFranquia()
@@ -346,7 +346,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-140 report 62, Refeição por Empresa (listed with the corporate-meals setting): the meals
+    ' Report 62, Refeição por Empresa (listed with the corporate-meals setting): the meals
     ' of the period sold on account to a company's employees, summed by company and product
     <Fact>
     Public Sub Relatorio62RefeicaoPorEmpresa()
@@ -366,7 +366,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-144 report 11, Relatório de Erros (listed for user 9999 only): the error log as the
+    ' Report 11, Relatório de Erros (listed for user 9999 only): the error log as the
     ' suite's own error routine writes it
     <Fact>
     Public Sub Relatorio11ErrosDoSistema()
@@ -381,7 +381,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-135 report 76, Folha de Inventário: a product's opening balance, movements, count and the
+    ' Report 76, Folha de Inventário: a product's opening balance, movements, count and the
     ' count's adjustment over the period
     <Fact>
     Public Sub Relatorio76FolhaDeInventario()
@@ -399,7 +399,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-140 report 64, Fluxo de Pessoas de 1/2 em 1/2 Hora (listed with the corporate-meals
+    ' Report 64, Fluxo de Pessoas de 1/2 em 1/2 Hora (listed with the corporate-meals
     ' setting): how many employees of a sector and kind bought in each half hour of the day
     <Fact>
     Public Sub Relatorio64FluxoDePessoas()
@@ -422,7 +422,7 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-129 report 68, Movimentação de Cofre: the store's safe count of the day, with no till left
+    ' Report 68, Movimentação de Cofre: the store's safe count of the day, with no till left
     ' open on or before it
     <Fact>
     Public Sub Relatorio68MovimentoDeCofre()

@@ -3,7 +3,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports Xunit
 
 ''' <summary>
-''' Reports 46 (promoter credits, J-054-125) and 63 (employee consumption by company, J-054-140) of
+''' Reports 46 (promoter credits) and 63 (employee consumption by company) of
 ''' Relatórios ▸ Descritivos, opened from FRM_Relatorios by their number as Relatorios3Tests does,
 ''' behind the licence check, on rows each test seeds.
 ''' </summary>
@@ -61,7 +61,7 @@ Public Class Relatorios4Tests
         Return vista.GetRowCellValue(l(0), pedido)
     End Function
 
-    ' J-054-125 report 46, Creditos de Promoter: the credits of the day's sales summed by promoter
+    ' Report 46, Creditos de Promoter: the credits of the day's sales summed by promoter
     <Fact>
     Public Sub Relatorio46CreditosDePromoter()
         Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Loja]) VALUES (99446, 'TESTE REL4 PROMOTER', 1)")
@@ -73,7 +73,7 @@ Public Class Relatorios4Tests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-140 report 63, Consumo de Funcionários por Empresa (listed with the corporate-meals
+    ' Report 63, Consumo de Funcionários por Empresa (listed with the corporate-meals
     ' setting): what a company's employee consumed in the period, quantity and total by product
     <Fact>
     Public Sub Relatorio63ConsumoFuncionarioPorEmpresa()

@@ -3,7 +3,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports Xunit
 
 ''' <summary>
-''' The reports of Relatórios ▸ Descritivos (J-054-124..148): FRM_Relatorios lists them by number,
+''' The reports of Relatórios ▸ Descritivos: FRM_Relatorios lists them by number,
 ''' the chosen one opens, filters by store and period and fills its grid from its Proc_Rel_N, behind
 ''' the licence check, on rows the test seeds.
 ''' </summary>
@@ -95,7 +95,7 @@ Public Class RelatoriosTests
         Return relogio
     End Function
 
-    ' J-054-124 report 1, Venda de Produtos (Grupo, Subgrupo e Fornecedor): the seeded day's sales
+    ' Report 1, Venda de Produtos (Grupo, Subgrupo e Fornecedor): the seeded day's sales
     ' by group, without their parts, and Exportar ▸ Excel writes them to the .xls chosen
     <Fact>
     Public Sub Relatorio1VendasPorGrupoEExportaExcel()
@@ -140,7 +140,7 @@ Public Class RelatoriosTests
         Assert.Equal(0, linhas)
     End Sub
 
-    ' J-054-125 report 2, Comissões por Período: an attendant's service of the period, tips apart,
+    ' Report 2, Comissões por Período: an attendant's service of the period, tips apart,
     ' and what he receives at his register's percentages (10% of the service, 50% of the tips)
     <Fact>
     Public Sub Relatorio2ComissaoDoAtendente()
@@ -162,7 +162,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-139 report 77, Venda por Alíquota Efetiva: a seeded sale of a product taxed at 18% with
+    ' Report 77, Venda por Alíquota Efetiva: a seeded sale of a product taxed at 18% with
     ' a 40% base reduction shows by store and till at its effective rate, 10.8%, with its base and tax
     <Fact>
     Public Sub Relatorio77VendaPorAliquotaEfetiva()
@@ -184,7 +184,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-139 report 65, Listagem de Cupons (ECF, PED, CNFM): the seeded day's receipts with their
+    ' Report 65, Listagem de Cupons (ECF, PED, CNFM): the seeded day's receipts with their
     ' COO, consumer's CPF and total; a cash drop of the same till is not a receipt
     <Fact>
     Public Sub Relatorio65ListaOsCuponsDoDia()
@@ -205,7 +205,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-124 report 66, Venda de Produtos por Hora: by quantity, each product's sales of the
+    ' Report 66, Venda de Produtos por Hora: by quantity, each product's sales of the
     ' seeded day fall in the columns of their hours, with the day's total
     <Fact>
     Public Sub Relatorio66VendasPorHora()
@@ -228,7 +228,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-130 report 8, Taxa de Franquia (listed with the multi-store licence, whose store list
+    ' Report 8, Taxa de Franquia (listed with the multi-store licence, whose store list
     ' starts on this store): the store's sales of the period (not the parts of products, not other
     ' days) beside its franchise fees
     <Fact>
@@ -252,7 +252,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-131 report 9, Produtos Cancelados: the items cancelled in the period with the waiter's
+    ' Report 9, Produtos Cancelados: the items cancelled in the period with the waiter's
     ' name, reason and value; not those of another day
     <Fact>
     Public Sub Relatorio9ProdutosCancelados()
@@ -271,7 +271,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-142 report 36, Tempos de Entregas: the average times of the period's deliveries by the
+    ' Report 36, Tempos de Entregas: the average times of the period's deliveries by the
     ' customers' district (a tip row is no delivery)
     <Fact>
     Public Sub Relatorio36TemposDeEntregaPorBairro()
@@ -305,28 +305,28 @@ Public Class RelatoriosTests
         Return valores
     End Function
 
-    ' J-054-141 report 57, Listagem de Plano de Contas: the chart of accounts with its expected share
+    ' Report 57, Listagem de Plano de Contas: the chart of accounts with its expected share
     <Fact>
     Public Sub Relatorio57ListaOPlanoDeContas()
         Ambiente.Consulta("INSERT INTO [Plano de Contas] ([Número Plano], [Nome Conta], [Percentual Esperado], [Operador]) VALUES (2, 'TESTE I32 ALUGUEL', 12, 'ADMINISTRADOR')")
         Assert.Contains("TESTE I32 ALUGUEL", Listagem(Of FRM_Listagem_Plano_Conta)("57", "Nome Conta"))
     End Sub
 
-    ' J-054-141 report 58, Listagem de Fornecedores: the suppliers with their contacts
+    ' Report 58, Listagem de Fornecedores: the suppliers with their contacts
     <Fact>
     Public Sub Relatorio58ListaOsFornecedores()
         Ambiente.Consulta("INSERT INTO [Fornecedores] ([Nome Fornecedor], [Contato], [Cidade]) VALUES ('TESTE I32 DISTRIBUIDORA', 'ANA', 'SALVADOR')")
         Assert.Contains("TESTE I32 DISTRIBUIDORA", Listagem(Of FRM_Listagem_Fornecedor)("58", "Nome Fornecedor"))
     End Sub
 
-    ' J-054-141 report 59, Listagem de Motivos de Cancelamento
+    ' Report 59, Listagem de Motivos de Cancelamento
     <Fact>
     Public Sub Relatorio59ListaOsMotivosDeCancelamento()
         Ambiente.Consulta("INSERT INTO [Motivos Cancelamento] ([Cancelamento], [Operador]) VALUES ('TESTE I32 DESISTENCIA', 'ADMINISTRADOR')")
         Assert.Contains("TESTE I32 DESISTENCIA", Listagem(Of FRM_Listagem_Motivo_Cancelamento)("59", "Cancelamento"))
     End Sub
 
-    ' J-054-136 report 51, Listagem de Pontos de Clientes: the points of the customers of the
+    ' Report 51, Listagem de Pontos de Clientes: the points of the customers of the
     ' operator's stores, not of deleted customers
     <Fact>
     Public Sub Relatorio51PontosDosClientes()
@@ -343,7 +343,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-138 report 52, Listagem de Cheques Recebidos: the cheques of the till's day, not the
+    ' Report 52, Listagem de Cheques Recebidos: the cheques of the till's day, not the
     ' other payments
     <Fact>
     Public Sub Relatorio52ChequesRecebidos()
@@ -361,7 +361,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-139 report 72, Reduções Z: the Z readings of the period; "Apenas manual" leaves out those
+    ' Report 72, Reduções Z: the Z readings of the period; "Apenas manual" leaves out those
     ' the printer wrote
     <Fact>
     Public Sub Relatorio72ReducoesZ()
@@ -380,7 +380,7 @@ Public Class RelatoriosTests
         Assert.Equal({"TESTEI32A,TESTEI32B", "TESTEI32B"}, series)
     End Sub
 
-    ' J-054-146 Relatórios ▸ Gráficos, 0006 - Vendas por Grupos: the year's sales of the store by
+    ' Relatórios ▸ Gráficos, 0006 - Vendas por Grupos: the year's sales of the store by
     ' group (not the parts of products) drawn as the pie's slices
     <Fact>
     Public Sub GraficoVendasPorGrupo()
@@ -458,7 +458,7 @@ Public Class RelatoriosTests
         Return t
     End Function
 
-    ' J-054-147 Relatórios ▸ Mala Direta: the customers selected by code are marked, and Enviar
+    ' Relatórios ▸ Mala Direta: the customers selected by code are marked, and Enviar
     ' E-mail sends each the text written, with his first name in it, through the store's SMTP server
     <Fact>
     Public Sub MalaDiretaEnviaEmail()
@@ -516,7 +516,7 @@ Public Class RelatoriosTests
         Next
     End Sub
 
-    ' J-054-133 report 16, Compras de Produtos Diárias: each delivery of the period with its day,
+    ' Report 16, Compras de Produtos Diárias: each delivery of the period with its day,
     ' quantity and value; not those of other days, nor bonus deliveries when only the others are asked
     <Fact>
     Public Sub Relatorio16ComprasDiarias()
@@ -536,7 +536,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-133 report 17, Preço Médio de Compras: the product delivered in the period, by supplier
+    ' Report 17, Preço Médio de Compras: the product delivered in the period, by supplier
     <Fact>
     Public Sub Relatorio17PrecoMedio()
         Entregas("'" & Dia & "', 10, 0, 40", "'2026-11-04', 7, 0, 28")
@@ -553,7 +553,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-145 Relatórios ▸ Calendário de Aniversários: a day chosen in the month shown lists the
+    ' Relatórios ▸ Calendário de Aniversários: a day chosen in the month shown lists the
     ' store's customers born on that day of any year, with their age, marked for the mailing
     <Fact>
     Public Sub CalendarioDeAniversarios()
@@ -587,7 +587,7 @@ Public Class RelatoriosTests
         Assert.True(CBool(mala))
     End Sub
 
-    ' J-054-148 Relatórios ▸ Meus Relatórios (with the report builder's licence): starts 045's
+    ' Relatórios ▸ Meus Relatórios (with the report builder's licence): starts 045's
     ' GeradorDeRelatorios.exe from C:\Ms\DraveDex\Uteis with the operator on its command line
     <Fact>
     Public Sub MeusRelatoriosIniciaOGerador()
@@ -646,7 +646,7 @@ Public Class RelatoriosTests
 
     Private Declare Function symlink Lib "libc" (ByVal alvo As String, ByVal link As String) As Integer
 
-    ' J-054-133 report 15, Compras de Produtos: by supplier, the quantity and value each product was
+    ' Report 15, Compras de Produtos: by supplier, the quantity and value each product was
     ' delivered in the period, bonus deliveries left out when only the others are asked
     <Fact>
     Public Sub Relatorio15ComprasDeProdutos()
@@ -674,7 +674,7 @@ Public Class RelatoriosTests
         Application.DoEvents()
     End Sub
 
-    ' J-054-133 report 18, Compras Mensais de Fornecedores: the supplier's deliveries of the year
+    ' Report 18, Compras Mensais de Fornecedores: the supplier's deliveries of the year
     ' in the columns of their months, with the year's total
     <Fact>
     Public Sub Relatorio18ComprasMensaisDoFornecedor()
@@ -692,7 +692,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-133 report 19, Compras Mensais de Produtos: the product's deliveries of the year by month
+    ' Report 19, Compras Mensais de Produtos: the product's deliveries of the year by month
     <Fact>
     Public Sub Relatorio19ComprasMensaisDoProduto()
         Entregas("'2026-03-10', 10, 0, 40", "'2026-11-04', 7, 0, 28", "'2025-03-10', 1, 0, 99")
@@ -708,7 +708,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-126 report 49, Faturamento por Período: by day and till, the takings of each shift and in
+    ' Report 49, Faturamento por Período: by day and till, the takings of each shift and in
     ' all; courtesies left out, and with Sangria the shift's cash drops taken off
     <Fact>
     Public Sub Relatorio49FaturamentoPorTurno()
@@ -730,7 +730,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-124 report 75, Descida de Produtos: the quantity of each product sold in the period (not
+    ' Report 75, Descida de Produtos: the quantity of each product sold in the period (not
     ' the composed ones), its cost by the purchase unit, and the quantity grown by each percentage
     <Fact>
     Public Sub Relatorio75DescidaDeProdutos()
@@ -752,7 +752,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-135 report 69, Transferência de Produtos: the products moved between tables in the
+    ' Report 69, Transferência de Produtos: the products moved between tables in the
     ' period, with their value; not those of another day
     <Fact>
     Public Sub Relatorio69TransferenciaDeProdutos()
@@ -769,7 +769,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-138 report 44, Diferenças de Caixa: the store's register differences of the period, with
+    ' Report 44, Diferenças de Caixa: the store's register differences of the period, with
     ' what the system held and what was counted at the closing
     <Fact>
     Public Sub Relatorio44DiferencasDeCaixa()
@@ -789,7 +789,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-135 report 40, Saída de Almoxarifado: the storeroom issues of the period by product, with
+    ' Report 40, Saída de Almoxarifado: the storeroom issues of the period by product, with
     ' the operator and reason; not the other stock movements
     <Fact>
     Public Sub Relatorio40SaidaDeAlmoxarifado()
@@ -812,7 +812,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-135 report 53, Produção e Perdas: the period's production of a product (processed stock
+    ' Report 53, Produção e Perdas: the period's production of a product (processed stock
     ' movements only) with its losses, what remains and their values
     <Fact>
     Public Sub Relatorio53ProducaoEPerdas()
@@ -834,7 +834,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-137 report 80, Comodato/Consignação em Atraso: the store's loaned item whose return date
+    ' Report 80, Comodato/Consignação em Atraso: the store's loaned item whose return date
     ' has passed, with its days late; not one returned, nor one sold
     <Fact>
     Public Sub Relatorio80ComodatoEmAtraso()
@@ -855,7 +855,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-140 report 61, Total de Refeições por Empregados: the meals sold in the period to the
+    ' Report 61, Total de Refeições por Empregados: the meals sold in the period to the
     ' employees of each company (the customer's company), by day
     <Fact>
     Public Sub Relatorio61RefeicoesPorEmpresa()
@@ -878,7 +878,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-136 report 71, Produtos por Cliente: what each customer consumed in the period, with his
+    ' Report 71, Produtos por Cliente: what each customer consumed in the period, with his
     ' phone; not the parts of products, nor other days
     <Fact>
     Public Sub Relatorio71ConsumoPorCliente()
@@ -899,7 +899,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-132 report 13, Gastos com Insumos: the ingredients spent in the period (the parts of the
+    ' Report 13, Gastos com Insumos: the ingredients spent in the period (the parts of the
     ' products sold), quantity and cost by the purchase unit; courtesies left out when asked
     <Fact>
     Public Sub Relatorio13GastosComInsumos()
@@ -921,7 +921,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-130 report 73, Royalties (listed for the franchise group it was made for): a store's daily
+    ' Report 73, Royalties (listed for the franchise group it was made for): a store's daily
     ' sales of the chosen months in reais and dollars, the royalties due and their taxes
     <Fact>
     Public Sub Relatorio73RoyaltiesDoDia()
@@ -949,7 +949,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-132 report 55, Análise de Produto: the product typed by its code, its inventory counts of
+    ' Report 55, Análise de Produto: the product typed by its code, its inventory counts of
     ' the period in stock and purchase units
     <Fact>
     Public Sub Relatorio55InventariosDoProduto()
@@ -971,7 +971,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-128 report 5, Balancete: the year's takings by payment type in the columns of their
+    ' Report 5, Balancete: the year's takings by payment type in the columns of their
     ' months, cash less its drops, courtesies left out when asked
     <Fact>
     Public Sub Relatorio5BalanceteDasReceitas()
@@ -994,7 +994,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-126 report 3, Faturamento: by day and till, the takings of each payment type in its own
+    ' Report 3, Faturamento: by day and till, the takings of each payment type in its own
     ' column, cash less its drops, and the total without courtesies
     <Fact>
     Public Sub Relatorio3FaturamentoPorTipoDePagamento()
@@ -1016,7 +1016,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-134 report 37, Comparativo de Contas: the period's payables by account of plan 1, each
+    ' Report 37, Comparativo de Contas: the period's payables by account of plan 1, each
     ' account's share of them and the share it is expected to take
     <Fact>
     Public Sub Relatorio37ComparativoDeContas()
@@ -1038,7 +1038,7 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
-    ' J-054-132 report 14, Acompanhamento Geral da Casa: each day's sales by group, one column a
+    ' Report 14, Acompanhamento Geral da Casa: each day's sales by group, one column a
     ' group, and the day's total (not the parts of products)
     <Fact>
     Public Sub Relatorio14AcompanhamentoPorGrupo()
@@ -1076,7 +1076,7 @@ Public Class RelatoriosTests
         Assert.DoesNotContain(Process.GetProcesses(), Function(p) LinhaDeComando(p.Id).Contains("GeradorDeRelatorios.exe"))
     End Sub
 
-    ' J-054-135 report 24, Listagem de Produtos: the first time it opens the screen keeps its default
+    ' Report 24, Listagem de Produtos: the first time it opens the screen keeps its default
     ' layout (the columns it shows, in their places) in its layout file, without an error
     <Fact>
     Public Sub Relatorio24GuardaOLeiautePadrao()
@@ -1089,7 +1089,7 @@ Public Class RelatoriosTests
         Assert.Equal("4", CStr(tributo.Attribute("VisibleIndex")))
     End Sub
 
-    ' J-054-136 report 27, Listagem de Cortesias: the courtesies of the period with the customer who
+    ' Report 27, Listagem de Cortesias: the courtesies of the period with the customer who
     ' had them; not the other payments
     <Fact>
     Public Sub Relatorio27Cortesias()

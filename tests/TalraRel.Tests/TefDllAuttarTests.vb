@@ -37,7 +37,7 @@ Public Class TefDllAuttarTests
         Tela.Fim()
     End Sub
 
-    ' J-054-80 (its DLL TEF): the delivery payment's TEF (Frm_Vendas_Entrega_Pagamento_2.ExecutarTEF)
+    ' The delivery payment's TEF (Frm_Vendas_Entrega_Pagamento_2.ExecutarTEF)
     ' charges the 11,50 owed by credit card: the operator takes the amount offered and picks credit;
     ' the host approves it, the payment is stored with the host's NSU, brand and slip, and the
     ' delivery's closing confirms it at the host

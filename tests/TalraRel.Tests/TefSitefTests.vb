@@ -107,7 +107,7 @@ Public Class TefSitefTests
         Return File.ReadAllLines("CliSiTef.txt").Select(Function(l) l.Split(";"c)).Single(Function(c) c(0) = nsu)
     End Function
 
-    ' J-061-1, J-061-2, J-061-4 and 054's card payment by DLL: a delivery sale of 25,00 paid by
+    ' And 054's card payment by DLL: a delivery sale of 25,00 paid by
     ' credit card through SiTef: communication opened on the settings' server, the amount offered
     ' and the credit card chosen, the pinpad found, the card's last digits typed in the library's
     ' dialogue; the approved payment is stored for the sale with the library's NSU and slips, and
@@ -172,7 +172,7 @@ Public Class TefSitefTests
         End Using
     End Sub
 
-    ' J-061-1's error path: the settings name no server: the library refuses the communication, the
+    ' The error path: the settings name no server: the library refuses the communication, the
     ' operator is told so and nothing is charged
     <Fact>
     Public Sub ServidorEmBrancoRecusado()

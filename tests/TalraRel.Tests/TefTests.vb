@@ -52,7 +52,7 @@ Public Class TefTests
             End Sub)
     End Function
 
-    ' J-054-51 (its card part) with J-012-21: the counter sale of 11,50 paid by credit card through
+    ' The counter sale of 11,50 paid by credit card through
     ' TEF is approved by the manager for the amount, its note authorised, the slip naming the
     ' manager's NSU goes to the till's printer (the CAIXA spool), the transaction is confirmed at the
     ' manager and the sale ends paid by card
@@ -83,7 +83,7 @@ Public Class TefTests
         Assert.Equal(11.5D, CDec(cartao.Rows(0)(0)))
     End Sub
 
-    ' J-054-96: the cancellation of a card transaction the manager approved (the counter screen's TEF
+    ' The cancellation of a card transaction the manager approved (the counter screen's TEF
     ' cancellation with the values its dialog takes) is approved by the manager, but its slip goes
     ' to the ECF only, whose check refuses here: the till undoes the cancellation at the manager
     ' (NCN) and the sale's transaction stays confirmed
@@ -113,7 +113,7 @@ Public Class TefTests
         Assert.Equal("CONFIRMADA", transacoes(0).Situacao)
     End Sub
 
-    ' J-054-96 (TEF ADM): at an ECF till (PDV without NFC-e, a Bematech ECF), the counter's TEF ADM
+    ' TEF ADM: at an ECF till (PDV without NFC-e, a Bematech ECF), the counter's TEF ADM
     ' menu item sends the manager's administrative request; the numbered report's slip is printed
     ' on the ECF as a management report and the operation confirmed at the manager (with NFC-e the
     ' item is off; function 29 prints on the ECF only, so a till without one undoes the report)
@@ -149,7 +149,7 @@ Public Class TefTests
         Assert.Contains("RELATORIO DE TRANSACOES", If(File.Exists("BemaFI32.txt"), File.ReadAllText("BemaFI32.txt"), "").Substring(antes.Length))
     End Sub
 
-    ' J-054-96 (pending TEF check): a card sale approved at the manager whose confirmation never
+    ' The pending TEF check: a card sale approved at the manager whose confirmation never
     ' came (the till died after the answer: the answer still in resp and in [Retorno TEF]) is found
     ' by the ECF till's start (the selector's ECF check, UsarTEF.Verifica_Pendencias with the
     ' manager's program in its folder), undone at the manager (NCN) and the operator told so

@@ -58,7 +58,7 @@ Public Class TerminalLojaTests
         End Using
     End Sub
 
-    ' J-054-3: the Windows user's seat is found, taken with a new GUID with its modules, and released
+    ' The Windows user's seat is found, taken with a new GUID with its modules, and released
     <Fact>
     Public Sub AssentoDoUsuarioReservadoELiberado()
         Ambiente.Consulta("INSERT INTO [terminal server] ([terminal], [usuario], [office], [balcão ecf]) VALUES (1, 'outro', '1', 0), (2, '" & Environment.UserName.Replace("'", "''") & "', '1', 1)")
@@ -102,7 +102,7 @@ Public Class TerminalLojaTests
         Assert.Equal(0, CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [terminal server] WHERE [Portaria] = 1").Rows(0)(0)))
     End Sub
 
-    ' J-054-6: a user not linked to the default store works in his lowest linked store
+    ' A user not linked to the default store works in his lowest linked store
     <Fact>
     Public Sub UsuarioMovidoParaSuaMenorLoja()
         Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] IN (2, 3); INSERT INTO [Lojas] ([Código Loja], [NOME LOJA]) VALUES (2, 'LOJA 2'), (3, 'LOJA 3'); " &

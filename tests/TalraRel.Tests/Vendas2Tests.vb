@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The till's sales (J-054-46..76) in PDV mode: a counter sale of two seeded products paid in
+''' The till's sales in PDV mode: a counter sale of two seeded products paid in
 ''' cash, on an open register of this terminal, with the operator's session as his sign-in leaves it.
 ''' </summary>
 Public Class Vendas2Tests
@@ -38,7 +38,7 @@ Public Class Vendas2Tests
                           "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ")")
     End Sub
 
-    ' J-054-47: a counter sale at the till (PDV mode with NFC-e): each product's code (its name
+    ' A counter sale at the till (PDV mode with NFC-e): each product's code (its name
     ' shown as it is typed) and quantity 1; both items are on the sale's list with their prices and
     ' the total, and in [Movimentação] as the counter's items
     <Fact>
@@ -78,7 +78,7 @@ Public Class Vendas2Tests
         Assert.Equal(3.5D, CDec(movimento.Rows(1)("Preço")))
     End Sub
 
-    ' J-054-51: the counter sale's empty Enter opens its payment with the sale's total, and cash
+    ' The counter sale's empty Enter opens its payment with the sale's total, and cash
     ' above it shows the change
     <Fact>
     Public Sub BalcaoAbrePagamentoComTroco()
@@ -123,7 +123,7 @@ Public Class Vendas2Tests
         Assert.Contains("8,50", troco)
     End Sub
 
-    ' J-054-74: the online sales view (Manutenção ▸ Vendas On Line ▸ Balcão) lists the terminal
+    ' The online sales view (Manutenção ▸ Vendas On Line ▸ Balcão) lists the terminal
     ' with a counter sale open and, chosen, its items' total
     <Fact>
     Public Sub VendasOnLineBalcaoMostraTerminal()
@@ -150,7 +150,7 @@ Public Class Vendas2Tests
         Assert.True(total.Contains("24,00"), total & ": " & String.Join(" / ", mensagens))
     End Sub
 
-    ' J-054-75: a table left locked by another terminal (Manutenção ▸ Liberar Mesa e Cartão
+    ' A table left locked by another terminal (Manutenção ▸ Liberar Mesa e Cartão
     ' Travado): the operator's password on the keypad, the table's number on the number pad, and
     ' the table is free with the program's message
     <Fact>
@@ -190,7 +190,7 @@ Public Class Vendas2Tests
         Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [Status Mesa] WHERE [arz Numero] = 928").Rows.Count)
     End Sub
 
-    ' J-054-58: the price lookup (Consulta de Produtos) lists the store's products with their
+    ' The price lookup (Consulta de Produtos) lists the store's products with their
     ' prices, among them the two seeded ones
     <Fact>
     Public Sub ConsultaPrecosListaProdutos()

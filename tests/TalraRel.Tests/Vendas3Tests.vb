@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The sales jobs around the till (054 J-054-59..76): pads of waiters (tablita), tips, signed
+''' The sales jobs around the till: pads of waiters (tablita), tips, signed
 ''' tabs, courtesies, promoters, loyalty, the door, sales orders and their invoicing, identifiers,
 ''' online sales and happy hour. Each test opens its screen as its menu item does, behind the
 ''' licence check, and seeds and removes its own rows.
@@ -42,7 +42,7 @@ Public Class Vendas3Tests
                           "DELETE FROM [Funcionários] WHERE [Código Funcionário] = " & Garcom)
     End Sub
 
-    ' J-054-60: the waiter's pads 101 to 150 handed out: its record carries the block (the last one
+    ' The waiter's pads 101 to 150 handed out: its record carries the block (the last one
     ' used before the first) and the block is kept with who handed it; a start greater than the end
     ' is refused with its message
     <Fact>
@@ -73,7 +73,7 @@ Public Class Vendas3Tests
         Assert.Equal("ADMINISTRADOR", CStr(blocos.Rows(0)("Operador")))
     End Sub
 
-    ' J-054-61: a tip of 12,50 for the waiter posted at the table screen (Repique, the amount, the
+    ' A tip of 12,50 for the waiter posted at the table screen (Repique, the amount, the
     ' waiter's code): the waiter's tip commission and the cash entry of the same receipt; an amount
     ' of zero is refused with its message
     <Fact>
@@ -136,7 +136,7 @@ Public Class Vendas3Tests
         End Try
     End Function
 
-    ' J-054-62: a customer's signed tabs (Assinadas) found by his code: his name and limit, the two
+    ' A customer's signed tabs (Assinadas) found by his code: his name and limit, the two
     ' entries of his account (a tab of 35,00 and a credit of 10,00) and his balance of -25,00; an
     ' unknown code shows its message
     <Fact>
@@ -163,7 +163,7 @@ Public Class Vendas3Tests
         Assert.Contains("-25,00", saldo)
     End Sub
 
-    ' J-054-63: two of a product given to the customer as a courtesy (code, Enter, quantity,
+    ' Two of a product given to the customer as a courtesy (code, Enter, quantity,
     ' confirmed): the courtesy is his, not yet handed over; confirming an empty list shows its message
     <Fact>
     Public Sub ProdutoCortesiaLancadoParaOCliente()
@@ -191,7 +191,7 @@ Public Class Vendas3Tests
         Assert.Equal("ADMINISTRADOR", CStr(cortesias.Rows(0)("Operador")))
     End Sub
 
-    ' J-054-74: the online view of counter sales (Manutenção ▸ Vendas On Line ▸ Balcão) lists the
+    ' The online view of counter sales (Manutenção ▸ Vendas On Line ▸ Balcão) lists the
     ' terminal selling at its counter; chosen, its items and their total are shown
     <Fact>
     Public Sub VendasOnLineDoBalcaoMostraOTerminal()
@@ -215,7 +215,7 @@ Public Class Vendas3Tests
         Assert.Equal("16,00", total)
     End Sub
 
-    ' J-054-59: a valet ticket (Valetes): the prism and the car's plate printed on the valets'
+    ' A valet ticket (Valetes): the prism and the car's plate printed on the valets'
     ' printer (its spool file); an empty prism shows its message
     <Fact>
     Public Sub ValetImpressoComPrismaEPlaca()
@@ -239,7 +239,7 @@ Public Class Vendas3Tests
         IO.File.Delete(impressos(0))
     End Sub
 
-    ' J-054-73: the identifiers' control (Vendas ▸ Controle de Identificadores): a product's unit
+    ' The identifiers' control (Vendas ▸ Controle de Identificadores): a product's unit
     ' found by the product's code, ticked and sent to maintenance: its status changes and the stock
     ' loses the unit; saving with none ticked shows its message
     <Fact>
@@ -268,7 +268,7 @@ Public Class Vendas3Tests
         Assert.Equal(4D, CDec(Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] = " & Produto).Rows(0)(0)))
     End Sub
 
-    ' J-054-67: a guest registered at the door on a generated card (card number, name, sex, RG,
+    ' A guest registered at the door on a generated card (card number, name, sex, RG,
     ' saved): the card carries the guest and has passed the door; saving without a name shows its
     ' message
     <Fact>

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' Sales (J-054-46..57): the sales selector, behind the licence check of a plain back office.
+''' Sales: the sales selector, behind the licence check of a plain back office.
 ''' </summary>
 Public Class Vendas4Tests
     Implements IDisposable
@@ -68,7 +68,7 @@ Public Class Vendas4Tests
         Tela.Fim()
     End Sub
 
-    ' J-054-46: Vendas ▸ Seletor de Vendas (the selector as the menu item opens it) lists the
+    ' Vendas ▸ Seletor de Vendas (the selector as the menu item opens it) lists the
     ' screens the licence holds; in PDV mode a screen the licence lacks is refused with its message
     ' and none opens
     <Fact>
@@ -87,7 +87,7 @@ Public Class Vendas4Tests
         Assert.Equal("", ComCLS.FrmVenda)
     End Sub
 
-    ' J-054-53: the standard discount (X1) the sale screens apply: 10 % of a 25,00 sale gives
+    ' The standard discount (X1) the sale screens apply: 10 % of a 25,00 sale gives
     ' 2,50; with no reason the screen refuses with its message, with one it hands the amount back
     <Fact>
     Public Sub DescontoPadraoValidado()
@@ -115,7 +115,7 @@ Public Class Vendas4Tests
         Assert.Equal("TESTE CLIENTE", ComCLS.ExpliqueDesconto)
     End Sub
 
-    ' J-054-54: the counter sale's "−" (cancel the last item) with no row chosen on the list: the
+    ' The counter sale's "−" (cancel the last item) with no row chosen on the list: the
     ' last item leaves the sale, the first stays
     <Fact>
     Public Sub BalcaoCancelaUltimoItem()
@@ -133,7 +133,7 @@ Public Class Vendas4Tests
         Assert.Equal(1, itens)
     End Sub
 
-    ' J-054-55: at the table screen, the table's number, Transferência (F7), the destination and
+    ' At the table screen, the table's number, Transferência (F7), the destination and
     ' Enter open the transfer screen; "Transfere" (all items) and OK, confirmed, move both items
     <Fact>
     Public Sub MesaTransferidaPelaTelaDeTransferencia()
@@ -192,7 +192,7 @@ Public Class Vendas4Tests
         Assert.Equal(2, Ambiente.Consulta("SELECT 1 FROM [Movimentação] WHERE [MESA] = " & Destino).Rows.Count)
     End Sub
 
-    ' J-054-57: the table screen's "Mensagem p/ Ponto de Produção" (its opener, with the table,
+    ' The table screen's "Mensagem p/ Ponto de Produção" (its opener, with the table,
     ' attendant and register): the kitchen chosen, a message sent; the kitchen printer's slip is in
     ' the spool with the point, the table and the text
     <Fact>
@@ -232,7 +232,7 @@ Public Class Vendas4Tests
         Assert.Empty(IO.Directory.GetFiles(spool).Except(antes))
     End Sub
 
-    ' J-054-52: the counter sale's Operações ▸ Identifica Consumidor before the receipt opens (a
+    ' The counter sale's Operações ▸ Identifica Consumidor before the receipt opens (a
     ' till with its ECF): an invalid CPF is refused with its message, a valid one identifies the
     ' consumer of the sale
     <Fact>
@@ -266,7 +266,7 @@ Public Class Vendas4Tests
         Assert.Equal("52998224725", FuncoesDados.ClienteEcfNfe.CPF)
     End Sub
 
-    ' J-054-50: the selector's "Contingência" (the counter sale in emergency mode): both products
+    ' The selector's "Contingência" (the counter sale in emergency mode): both products
     ' sold are the counter's items in [Movimentação]; extra change, not offered in emergency mode,
     ' is refused with its message
     <Fact>

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' Sales (J-054-48, J-054-76): the touch counter sale and the happy-hour bonus items of a table,
+''' Sales: the touch counter sale and the happy-hour bonus items of a table,
 ''' on products of store 1 the tests seed, behind the licence check of a till with NFC-e.
 ''' </summary>
 Public Class Vendas5Tests
@@ -44,7 +44,7 @@ Public Class Vendas5Tests
         Tela.Fim()
     End Sub
 
-    ' J-054-48: the selector's "Balcão Touch" opens the touch screen; two product buttons pressed
+    ' The selector's "Balcão Touch" opens the touch screen; two product buttons pressed
     ' put both products on the counter sale of this terminal
     <Fact>
     Public Sub BalcaoTouchVendeProdutos()
@@ -71,7 +71,7 @@ Public Class Vendas5Tests
         Assert.Equal({CDbl(Produto1), CDbl(Produto2)}, linhas.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(0))))
     End Sub
 
-    ' J-054-76: a table whose item earned two happy-hour bonus items (ItensHappyHour): entering
+    ' A table whose item earned two happy-hour bonus items (ItensHappyHour): entering
     ' the table shows them (FRM_SelecionarHappyHour), and OK delivers both on the table, which
     ' leaves none to deliver
     <Fact>

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' Sales (J-054-46..76): a quote (DAV), a table's tab, a counter sale, on a seeded customer and
+''' Sales: a quote (DAV), a table's tab, a counter sale, on a seeded customer and
 ''' two seeded products of store 1.
 ''' </summary>
 Public Class VendasTests
@@ -51,7 +51,7 @@ Public Class VendasTests
         Application.DoEvents()
     End Sub
 
-    ' J-054-69: a quote for a customer found by phone, two items, saved (the screen cleared) and
+    ' A quote for a customer found by phone, two items, saved (the screen cleared) and
     ' found again by its number with its items and total
     <Fact>
     Public Sub OrcamentoGravadoEReencontrado()
@@ -154,7 +154,7 @@ Public Class VendasTests
             End Sub)
     End Function
 
-    ' J-054-49: a table opened with two items at the table screen: the items are the table's in
+    ' A table opened with two items at the table screen: the items are the table's in
     ' [Movimentação] and the screen is back at the table prompt
     <Fact>
     Public Sub MesaAbertaComItens()
@@ -168,7 +168,7 @@ Public Class VendasTests
         Assert.Equal("Mesa", prompt)
     End Sub
 
-    ' J-054-49: the table's check (F4, the people count, Enter) printed on the till printer (its
+    ' The table's check (F4, the people count, Enter) printed on the till printer (its
     ' spool file, which the print manager sends to the printer) and the table closed
     <Fact>
     Public Sub MesaContaImpressaEFechada()
@@ -214,7 +214,7 @@ Public Class VendasTests
         Assert.Equal(2, CInt(conta.Rows(0)(0)))
     End Sub
 
-    ' J-054-56: the table map (Vendas ▸ Mapa de Vendas) lists an open table with the open icon,
+    ' The table map (Vendas ▸ Mapa de Vendas) lists an open table with the open icon,
     ' and the open amount counts its items
     <Fact>
     Public Sub MapaMostraMesaAberta()

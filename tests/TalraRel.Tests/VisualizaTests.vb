@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The cashier's views (J-054-89..92): what the registers sold, shown from the rows the test seeds.
+''' The cashier's views: what the registers sold, shown from the rows the test seeds.
 ''' </summary>
 Public Class VisualizaTests
     Implements IDisposable
@@ -29,7 +29,7 @@ Public Class VisualizaTests
         Ambiente.Consulta("DELETE FROM [Produto Local] WHERE [Código Produto] = 999001; DELETE FROM [Caixas em Uso] WHERE [Numero Caixa] = 929; DELETE FROM [Caixa Local] WHERE [Nº Cupom] = 99929")
     End Sub
 
-    ' J-054-90: the products sold by hour show the seeded sale under its hour only
+    ' The products sold by hour show the seeded sale under its hour only
     <Fact>
     Public Sub ProdutoPorHoraMostraAHoraDaVenda()
         Dim colunas As List(Of String) = Nothing
@@ -54,7 +54,7 @@ Public Class VisualizaTests
         Assert.DoesNotContain("13", colunas)
     End Sub
 
-    ' J-054-89: the receipts of each register in use, read from the register's own database: its cash
+    ' The receipts of each register in use, read from the register's own database: its cash
     ' sum as the register holds it
     <Fact>
     Public Sub RecebimentosPorCaixaMostraODinheiro()
@@ -79,7 +79,7 @@ Public Class VisualizaTests
         Assert.Equal(soma, CDec(dinheiro))
     End Sub
 
-    ' J-054-91: the movement summary gathers each register's receipts into [Visualiza Resumo] and
+    ' The movement summary gathers each register's receipts into [Visualiza Resumo] and
     ' shows the takings (every register in use here is this machine, each read from its database)
     <Fact>
     Public Sub ResumoMostraFaturamentoDoCaixa()

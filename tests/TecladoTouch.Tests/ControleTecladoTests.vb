@@ -17,7 +17,7 @@ Public Class ControleTecladoTests
     End Sub
 
     <Fact>
-    Public Sub J072_1_TeclasTocadasEnchemODisplayEEnterDaOValor()
+    Public Sub TeclasTocadasEnchemODisplayEEnterDaOValor()
         Using f As New Form, k As New TecladoTouch.ControleTeclado
             f.Controls.Add(k)
             f.Show()

@@ -77,7 +77,7 @@ Public Class ColleterTests
         Return texto
     End Function
 
-    ' J-073-3 (the terminal dialogue): a terminal starts, a table, the waiter and an item are
+    ' The terminal dialogue: a terminal starts, a table, the waiter and an item are
     ' typed, and the order lands in [Movimentação]
     <Fact>
     Public Sub PedidoDoTerminalGravaMovimentacao()
@@ -119,7 +119,7 @@ Public Class ColleterTests
         End Try
     End Sub
 
-    ' J-073-6: F3 with a table typed is its bill check: the terminal is shown the table's first item
+    ' F3 with a table typed is its bill check: the terminal is shown the table's first item
     <Fact>
     Public Sub ConferenciaMostraItemDaMesa()
         Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
@@ -136,7 +136,7 @@ Public Class ColleterTests
         End Try
     End Sub
 
-    ' J-073-4: F1 with a table typed closes its account with the number of people typed next
+    ' F1 with a table typed closes its account with the number of people typed next
     <Fact>
     Public Sub F1FechaContaDaMesa()
         Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
@@ -156,7 +156,7 @@ Public Class ColleterTests
         End Try
     End Sub
 
-    ' J-073-5: F2 with a table typed transfers it: its items move to the table typed next
+    ' F2 with a table typed transfers it: its items move to the table typed next
     <Fact>
     Public Sub F2TransfereMesa()
         Const Destino As Integer = 9252
@@ -178,7 +178,7 @@ Public Class ColleterTests
         End Try
     End Sub
 
-    ' J-073-1: the Colleter hub is driven from start to close: a terminal's start is answered with
+    ' The Colleter hub is driven from start to close: a terminal's start is answered with
     ' the table prompt, and shutting the terminals closes the hub's port
     <Fact>
     Public Sub HubColleterIniciadoEFechado()
@@ -192,7 +192,7 @@ Public Class ColleterTests
             tela.Dispose()
         End Try
     End Sub
-    ' J-073-7: a price-check terminal (its operation in Terminais.ini) shows the price of the product
+    ' A price-check terminal (its operation in Terminais.ini) shows the price of the product
     ' typed; left idle longer than the clear time, the next polling pass asks it for the next product
     ' (on the display, through the Gradual display functions the reset uses)
     <Fact>

@@ -38,7 +38,7 @@ Public Class BematechTests
     End Sub
 
     <Fact>
-    Public Sub J063_4_CupomFiscalDeVenda()
+    Public Sub CupomFiscalDeVenda()
         Dim antes As Long() = Memoria()
         Executa(Function() ecf.BematechAbreCupomECF("", "SP", "BE091010100011234567", "", False, False, False))
         Executa(Function() ecf.BematechImprimeItemECF("000123", "REFRIGERANTE LATA", "1800", "I", "2", "2", "4,50", "$", "0", False, "UN", False, "SP", "BE091010100011234567", False, False))
@@ -53,7 +53,7 @@ Public Class BematechTests
     End Sub
 
     <Fact>
-    Public Sub J063_4_DescontoNoTotalBaixaOGrandeTotal()
+    Public Sub DescontoNoTotalBaixaOGrandeTotal()
         Dim antes As Long() = Memoria()
         Executa(Function() ecf.BematechAbreCupomECF("", "SP", "BE091010100011234567", "", False, False, False))
         Executa(Function() ecf.BematechImprimeItemECF("000123", "REFRIGERANTE LATA", "1800", "I", "2", "2", "4,50", "$", "0", False, "UN", False, "SP", "BE091010100011234567", False, False))
@@ -66,7 +66,7 @@ Public Class BematechTests
     End Sub
 
     <Fact>
-    Public Sub J063_9_Sangria()
+    Public Sub Sangria()
         Dim antes As Long() = Memoria()
         Executa(Function() ecf.BematechImprimeSangriaECF("50,00", "Retirada do caixa"))
         Dim depois As Long() = Memoria()
@@ -76,7 +76,7 @@ Public Class BematechTests
     End Sub
 
     <Fact>
-    Public Sub J063_11_LeituraX()
+    Public Sub LeituraX()
         Dim antes As Long() = Memoria()
         Executa(Function() ecf.BematechLeituraXECF())
         Assert.Contains("LeituraX|", Impresso())

@@ -45,10 +45,10 @@ Public Class ClassesFiscaisTests
         Next
     End Sub
 
-    ' J-063-1 and J-042-1's driver: the printer is prepared (the driver's BemaFI32.ini), its port
+    ' With the driver: the printer is prepared (the driver's BemaFI32.ini), its port
     ' opened, the truncation programmed and the driver closed
     <Fact>
-    Public Sub J063_1_ImpressoraPreparadaAbertaEFechada()
+    Public Sub ImpressoraPreparadaAbertaEFechada()
         Dim impresso = Imprimindo(Sub()
                                     Assert.True(ecf.CarregaDLLECF(Modelo, "SP", "", ""))
                                     Assert.True(ecf.AbrePortaECF(Modelo, ""))
@@ -60,10 +60,10 @@ Public Class ClassesFiscaisTests
         Assert.True(Directory.Exists("C:/Bematech"))
     End Sub
 
-    ' J-063-2 with J-042-1: the printer answers it is on, its CNPJ and IE, its clock agrees with the
+    ' The printer answers it is on, its CNPJ and IE, its clock agrees with the
     ' PC's; its serial is then checked against the licence, absent here, and refused
     <Fact>
-    Public Sub J063_2_IdentidadeLidaESerieConferidaComALicenca()
+    Public Sub IdentidadeLidaESerieConferidaComALicenca()
         Assert.True(ecf.ValidaLigadoECF(Modelo, False))
         Dim memoria = File.ReadAllText("BemaFI32.ecf").Split(" "c)
         Assert.Equal(memoria(1), ecf.CNPJMFD(Modelo))
@@ -74,9 +74,9 @@ Public Class ClassesFiscaisTests
         Assert.NotEmpty(mensagens)
     End Sub
 
-    ' J-063-3: at start-up a receipt left open on the printer is cancelled
+    ' At start-up a receipt left open on the printer is cancelled
     <Fact>
-    Public Sub J063_3_CupomDeixadoAbertoECancelado()
+    Public Sub CupomDeixadoAbertoECancelado()
         AbreCupomComItens(1)
         Dim antes = Memoria()
         Assert.Equal(1L, antes(13) And 1)
@@ -87,9 +87,9 @@ Public Class ClassesFiscaisTests
         Assert.Equal(antes(10) + 900, depois(10))
     End Sub
 
-    ' J-063-5: an item cancelled on the open receipt is marked cancelled in the till's item log
+    ' An item cancelled on the open receipt is marked cancelled in the till's item log
     <Fact>
-    Public Sub J063_5_ItemCanceladoNoCupomENoLog()
+    Public Sub ItemCanceladoNoCupomENoLog()
         AbreCupomComItens(2)
         Dim coo As Long = Memoria()(3)
         Ambiente.Consulta("DELETE FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = 'TESTE063CANC'; " &
@@ -106,10 +106,10 @@ Public Class ClassesFiscaisTests
         End Try
     End Sub
 
-    ' J-063-6: on the restaurant printer a table's items are registered in the printer, the table
+    ' On the restaurant printer a table's items are registered in the printer, the table
     ' is moved to another, whose receipt opens with those items and is paid; the menu is printed
     <Fact>
-    Public Sub J063_6_MesaNaImpressoraDeRestaurante()
+    Public Sub MesaNaImpressoraDeRestaurante()
         Const Restaurante As String = "BEMATECH RESTAURANTE"
         Dim antes = Memoria()
         Dim impresso = Imprimindo(Sub()
@@ -128,9 +128,9 @@ Public Class ClassesFiscaisTests
         Assert.Equal("Cardapio|||", impresso.Last())
     End Sub
 
-    ' J-063-8: a change voucher (contra-vale) printed as a linked non-fiscal receipt
+    ' A change voucher (contra-vale) printed as a linked non-fiscal receipt
     <Fact>
-    Public Sub J063_8_ContraValeImpresso()
+    Public Sub ContraValeImpresso()
         Dim antes = Memoria()
         Dim impresso = Imprimindo(Sub() Assert.True(ecf.ContraValeImprimeECF(Modelo, "Dinheiro", "5,00", "20,00", False, Config.ConexaoDados, "", "", "1", "1", "1", "SP", False)))
         Assert.Contains(impresso, Function(l) l.StartsWith("AbreVinculado|"))
@@ -138,11 +138,11 @@ Public Class ClassesFiscaisTests
         Assert.Equal(antes(7) + 1, Memoria()(7))
     End Sub
 
-    ' J-063-10: a management report of free text, as the facade prints it once its checks
+    ' A management report of free text, as the facade prints it once its checks
     ' (date, the serial against the licence, grand total) have passed: its lines, then the report
     ' closed
     <Fact>
-    Public Sub J063_10_RelatorioGerencialImpresso()
+    Public Sub RelatorioGerencialImpresso()
         Dim impresso = Imprimindo(Sub()
                                       Assert.True(bema.BematechImprimeRelatorioGerencialECF("MESAS EM ABERTO" & vbCrLf & "MESA 12   R$ 45,00", False))
                                       Assert.True(bema.BematechFechaRelatorioGerencialECF(False))
@@ -153,10 +153,10 @@ Public Class ClassesFiscaisTests
         Assert.StartsWith("FechaGerencial|", impresso.Last())
     End Sub
 
-    ' J-063-12: the fiscal memory's reading of a period of dates, as the facade hands it on once the
+    ' The fiscal memory's reading of a period of dates, as the facade hands it on once the
     ' serial has passed its check against the licence
     <Fact>
-    Public Sub J063_12_LeituraDaMemoriaFiscalPorData()
+    Public Sub LeituraDaMemoriaFiscalPorData()
         Dim antes = Memoria()
         Dim impresso = Imprimindo(Sub() Assert.True(bema.BematechLeituraMemoriaDataECF("01/11/2026", "30/11/2026", False, False)))
         Assert.Single(impresso)
@@ -164,10 +164,10 @@ Public Class ClassesFiscaisTests
         Assert.Equal(antes(3) + 1, Memoria()(3))
     End Sub
 
-    ' J-063-15: the drawer is opened (and its opening recorded for the operator and register), its
+    ' The drawer is opened (and its opening recorded for the operator and register), its
     ' state read, and the paper cut
     <Fact>
-    Public Sub J063_15_GavetaEGuilhotina()
+    Public Sub GavetaEGuilhotina()
         Dim operador = Config.ConfigUsuarioNome, caixa = Config.CaixaNumero
         Config.ConfigUsuarioNome = "TESTE GAVETA063"
         Config.CaixaNumero = "7"
@@ -187,10 +187,10 @@ Public Class ClassesFiscaisTests
         End Try
     End Sub
 
-    ' J-063-14: the PAF-ECF sales file of a period for one ECF (R01 from the ECF and the PAF's
+    ' The PAF-ECF sales file of a period for one ECF (R01 from the ECF and the PAF's
     ' register, R04 a fiscal receipt of the ECF's log, R05 its item from the till's log), written under C:\Ms\SelleRioNet\PAF
     <Fact>
-    Public Sub J063_14_ArquivoDeVendasDoPeriodo()
+    Public Sub ArquivoDeVendasDoPeriodo()
         Const Serie As String = "BE0914TESTE063140"
         Dim limpa = Sub() Ambiente.Consulta("DELETE FROM [ECFs] WHERE [Serie ECF] = '" & Serie & "'; DELETE FROM [CAD_PAFECF] WHERE [NomeComercial] = 'DESENVOLVEDORA TESTE'; DELETE FROM [ECF Log] WHERE [Nº Serie ECF] = '" & Serie & "'; DELETE FROM [ECF Item Log Local] WHERE [Nº Serie ECF] = '" & Serie & "'")
         limpa()

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' J-038-1: UpdateFLI on the data server rebuilds the day's inventory sheet and copies the lines
+''' UpdateFLI on the data server rebuilds the day's inventory sheet and copies the lines
 ''' the tills staged in folha_Inventario_Local into it, when it opens; on a till it refuses with
 ''' its message and ends.
 ''' </summary>

@@ -21,7 +21,7 @@ Public Class BancoTests
     End Sub
 
     <Fact>
-    Public Sub J039_2_SqlExecutadoComTempoNoLog()
+    Public Sub SqlExecutadoComTempoNoLog()
         ServidorSql()
         Using t As New PastaTemporaria("c:/ms/dravedex")
             IO.File.WriteAllText("c:/ms/dravedex/dravedex.ini", "[Geral]" & vbCrLf & "GravaLogSql=1" & vbCrLf)

@@ -5,7 +5,7 @@ Imports Xunit
 Public Class UtilTests
 
     <Fact>
-    Public Sub J039_1_IniGravadoELidoComCopiaDeSeguranca()
+    Public Sub IniGravadoELidoComCopiaDeSeguranca()
         Using t As New PastaTemporaria("c:/ms/dravedex")
             Assert.True(ConfigFile.Gravar("Rede", "Servidor", "localhost", ConfigFile.file))
             Assert.Equal("localhost", ConfigFile.Ler("Rede", "Servidor", "x", ConfigFile.file))
@@ -17,7 +17,7 @@ Public Class UtilTests
     End Sub
 
     <Fact>
-    Public Sub J039_3_ArquivoTextoGravadoLidoETrancado()
+    Public Sub ArquivoTextoGravadoLidoETrancado()
         Using t As New PastaTemporaria("c:/ms/dravedex")
             Dim arquivo As String = "c:\ms\dravedex\caixa.txt"
             Util.File.grava(arquivo, "linha 1" & vbCrLf & "linha 2")
@@ -34,7 +34,7 @@ Public Class UtilTests
     End Sub
 
     <Fact>
-    Public Sub J039_4_PastaCriadaComAsPastasAcima()
+    Public Sub PastaCriadaComAsPastasAcima()
         Using t As New PastaTemporaria()
             Diretorio.cria("C:\ms\dravedex\Dados\Fechamentos")
             Assert.True(Diretorio.existe("C:\ms\dravedex\Dados\Fechamentos"))
@@ -42,7 +42,7 @@ Public Class UtilTests
     End Sub
 
     <Fact>
-    Public Sub J039_5_BooleanoParaOBancoETextoParaBooleano()
+    Public Sub BooleanoParaOBancoETextoParaBooleano()
         Assert.Equal(1, Booleano.banco(True))
         Assert.Equal(0, Booleano.banco(False))
         Assert.False(Booleano.c_boolean(" "))
@@ -51,7 +51,7 @@ Public Class UtilTests
     End Sub
 
     <Fact>
-    Public Sub J039_6_DormeSeguraOChamador()
+    Public Sub DormeSeguraOChamador()
         Dim inicio As Date = Now
         Formulario.dorme(200)
         Formulario.evento()
@@ -59,7 +59,7 @@ Public Class UtilTests
     End Sub
 
     <Fact>
-    Public Sub J039_7_TrabalhoEmSegundoPlanoAtrasDaBarraDeProgresso()
+    Public Sub TrabalhoEmSegundoPlanoAtrasDaBarraDeProgresso()
         Dim threadTrabalho As Integer = -1
         Dim gerenciador As New AsyncManager With {.MessageProgressBar = "Aguarde"}
         gerenciador.InvokeAsync(Sub()

@@ -80,7 +80,7 @@ Public Class TerminaisTests
         Assert.Contains(mensagens, Function(m) m.Contains("chave de segurança 1"))
     End Sub
 
-    ' J-028-2, J-028-3 (the issue's check): a waiter signs in on a terminal, then an order for a
+    ' A waiter signs in on a terminal, then an order for a
     ' table lands in [Movimentação]
     <Fact>
     Public Sub PedidoDoTerminalGravaMovimentacao()
@@ -113,7 +113,7 @@ Public Class TerminaisTests
             Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'LANÇAMENTO'")
         End Try
     End Sub
-    ' J-028-7: after the order, the terminal moves the table's items to another table
+    ' After the order, the terminal moves the table's items to another table
     <Fact>
     Public Sub TransferenciaDeMesa()
         Dim comCls = Inicia()
@@ -140,7 +140,7 @@ Public Class TerminaisTests
             Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'TRANSFERÊNCIA')")
         End Try
     End Sub
-    ' J-028-5: after the order, the terminal asks for the table's bill check and is sent the table's total
+    ' After the order, the terminal asks for the table's bill check and is sent the table's total
     <Fact>
     Public Sub ConferenciaEnviaConsumoAoTerminal()
         Dim comCls = Inicia()
@@ -166,7 +166,7 @@ Public Class TerminaisTests
             Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'TRANSFERÊNCIA')")
         End Try
     End Sub
-    ' J-028-4: after the order, the terminal sends a cancellation of the item for the table (its
+    ' After the order, the terminal sends a cancellation of the item for the table (its
     ' cancellation slip goes to the item's production point) and is told it was sent
     <Fact>
     Public Sub CancelamentoEnviadoPeloTerminal()
@@ -193,7 +193,7 @@ Public Class TerminaisTests
             Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'TRANSFERÊNCIA')")
         End Try
     End Sub
-    ' J-028-6: after the order, the terminal asks for the table's bill: its account is closed
+    ' After the order, the terminal asks for the table's bill: its account is closed
     <Fact>
     Public Sub ContaSolicitadaFechaAMesa()
         Dim comCls = Inicia()
@@ -219,7 +219,7 @@ Public Class TerminaisTests
             Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'FECHAMENTO')")
         End Try
     End Sub
-    ' J-028-8: a prepaid card's balance asked from a terminal (code 71): its credit less what it
+    ' A prepaid card's balance asked from a terminal (code 71): its credit less what it
     ' has consumed (50,00 - 2 x 8,50)
     <Fact>
     Public Sub SaldoDoCartaoPrePago()
@@ -246,7 +246,7 @@ Public Class TerminaisTests
         End Try
     End Sub
 
-    ' J-028-9: "Cardápio" sends the products to the terminals as entries (product code + 32),
+    ' "Cardápio" sends the products to the terminals as entries (product code + 32),
     ' the store these tests give the terminals' menu
     Private Const LojaPropria As Integer = 928
 
@@ -273,7 +273,7 @@ Public Class TerminaisTests
         End Try
     End Sub
 
-    ' J-028-10: "Menus" sends the function menu (3072 to 3087, Saldo with prepaid cards); with
+    ' "Menus" sends the function menu (3072 to 3087, Saldo with prepaid cards); with
     ' RF.ini's Arvore=1 the menu goes as a tree, with the observations in their own folder
     <Fact>
     Public Sub MenusEArvoreDeObservacoes()
@@ -308,7 +308,7 @@ Public Class TerminaisTests
         End Try
     End Sub
 
-    ' J-028-11 and J-028-12: a waiter signed in on a terminal shows in the grid of connected
+    ' A waiter signed in on a terminal shows in the grid of connected
     ' terminals (Timer2's refresh) and his order in the list of orders, as Timer1's tick adds it
     ' (which then checks the licence again: not run here); "Desconectar", confirmed, signs all
     ' waiters out and empties the grid
