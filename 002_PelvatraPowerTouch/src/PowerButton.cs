@@ -15,15 +15,15 @@ using System.Windows.Forms;
 [LicenseProvider(typeof(PowerButtonRegLicenseProvider))]
 public partial class PowerButton : System.Windows.Forms.Control, System.Windows.Forms.IButtonControl
 {
-	private const uint TPM_RIGHTALIGN = 0x0008;
+	internal const uint TPM_RIGHTALIGN = 0x0008;
 	private const uint TPM_VCENTERALIGN = 0x0010;
 	private const uint TPM_BOTTOMALIGN = 0x0020;
-	private const uint TPM_RETURNCMD = 0x0100;
-	private const int SM_CXSCREEN = 0;
-	private const int SM_CYSCREEN = 1;
-	private const int SM_XVIRTUALSCREEN = 76;
-	private const int SM_CXVIRTUALSCREEN = 78;
-	private const int SM_CMONITORS = 80;
+	internal const uint TPM_RETURNCMD = 0x0100;
+	internal const int SM_CXSCREEN = 0;
+	internal const int SM_CYSCREEN = 1;
+	internal const int SM_XVIRTUALSCREEN = 76;
+	internal const int SM_CXVIRTUALSCREEN = 78;
+	internal const int SM_CMONITORS = 80;
 	private PowerButtonEnum.ButtonToggledEventHandler _pdButtonToggled;
 	private PowerButtonEnum.WhileMouseDownEventHandler _pdWhileMouseDown;
 	private PowerButtonEnum.MenuButtonPressedHandler _pdMenuButtonPressed;
@@ -69,9 +69,9 @@ public partial class PowerButton : System.Windows.Forms.Control, System.Windows.
 	private uint m_crDownImageTransparentColor;
 	private uint m_crMouseInImageTransparentColor;
 	private PowerButtonEnum.asdClickSound m_nMouseInSound;
-	private unsafe ATL.aa* m_strMouseInSoundFile;
-	private unsafe ATL.aa* m_strTextMargins;
-	private unsafe ATL.aa* m_strImageMargins;
+	private unsafe ATL.CString* m_strMouseInSoundFile;
+	private unsafe ATL.CString* m_strTextMargins;
+	private unsafe ATL.CString* m_strImageMargins;
 	private bool m_bEnableMouseInProperties;
 	private bool m_bEnableDownProperties;
 	private bool m_bTextWrap;
@@ -105,16 +105,16 @@ public partial class PowerButton : System.Windows.Forms.Control, System.Windows.
 	private PowerButtonEnum.asdImageEffect m_nImageEffectWhenMouseDown;
 	private PowerButtonEnum.asdImageEffect m_nImageEffectWhenMouseOver;
 	private PowerButtonEnum.asdImageStyle m_nDisabledImageStyle;
-	private unsafe ATL.aa* m_strCornerStyle;
-	private unsafe ATL.aa* m_strCornerRoundingLevel;
+	private unsafe ATL.CString* m_strCornerStyle;
+	private unsafe ATL.CString* m_strCornerRoundingLevel;
 	private PowerButtonEnum.asdClickSound m_nClickSound;
 	private IntPtr m_hgClickSoundMemory;
 	private IntPtr m_hgMouseInSoundMemory;
-	private unsafe ATL.aa* m_strClickSoundFile;
+	private unsafe ATL.CString* m_strClickSoundFile;
 	private bool m_bMousePressed;
 	private bool m_bHyperlink;
 	private bool m_bShowHyperlink;
-	private unsafe ATL.aa* m_strHyperlinkAddress;
+	private unsafe ATL.CString* m_strHyperlinkAddress;
 	private bool m_bVisited;
 	private PowerButtonEnum.asdXPColorScheme m_nXPColorScheme;
 	private bool m_bToggleButton;

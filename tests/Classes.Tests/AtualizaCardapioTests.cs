@@ -65,7 +65,7 @@ namespace Classes.Tests
         readonly Ambiente ambiente;
         public AtualizaCardapioTests(Ambiente ambiente) { this.ambiente = ambiente; }
 
-        // J-003-1: as the store's updater copies a menu table: the columns of the local table, the rows of
+        // As the store's updater copies a menu table: the columns of the local table, the rows of
         // the central one through the service, then inserts and updates in the local one.
         [Fact]
         public void CopiaDaCentralPreencheTabelaLocal()
@@ -94,7 +94,7 @@ namespace Classes.Tests
             }
         }
 
-        // J-003-2: the store's menu version against the central one.
+        // The store's menu version against the central one.
         // The versions compare by number: 2.9 is older than 2.10.
         [Fact]
         public void CardapioDaLojaMaisAntigoQueOCentralPedeAtualizacao()
@@ -106,7 +106,41 @@ namespace Classes.Tests
             Assert.True(DataBaseManager.VerificaAtualizacaoCardapio("9"));
         }
 
-        // J-003-3: support e-mailed after an update through the central service.
+        // After the backup the updater lists a table's columns inside its own transaction: the
+        // transaction stays usable and the row written in it is kept at commit.
+        [Fact]
+        public void ColunasLidasNaTransacaoNaoDesfazemATransacao()
+        {
+            int loja = 5000 + new Random().Next(4000);
+            bool backup = Parametros._backupCompleted;
+            Parametros._backupCompleted = true;
+            try
+            {
+                SqlConnection conexao = Conexao.OpenConnection();
+                SqlTransaction trans = conexao.BeginTransaction();
+                SqlCommand comando = new SqlCommand("INSERT INTO [Unidades] ([Código Loja], [descricao], [unidade]) VALUES (@loja, 'Quilo', 'KG')", conexao, trans);
+                comando.Parameters.AddWithValue("@loja", loja);
+                comando.ExecuteNonQuery();
+                Assert.Equal(3, DataBaseManager.RetornaColunasTabela("Unidades", false, trans).Count);
+                trans.Commit();
+                Assert.Single(DataBaseManager.RetornaDataSet("SELECT * FROM [Unidades] WHERE [Código Loja] = " + loja).Tables[0].Rows);
+            }
+            finally
+            {
+                Conexao.CloseConnection();
+                Parametros._backupCompleted = backup;
+                Ambiente.Sql("CLASSESLOJA", "DELETE FROM [Unidades] WHERE [Código Loja] = @p0", loja);
+            }
+        }
+
+        // A flag the central row leaves empty is copied as false, not as true.
+        [Fact]
+        public void FlagVaziaCopiadaComoFalsa()
+        {
+            Assert.Equal("0", Funcoes.FormatByType("BIT", ""));
+        }
+
+        // Support e-mailed after an update through the central service.
         // Behind the licence check: the licence it leaves in Parametros goes into the mail.
         [Fact]
         public void SuporteRecebeEmailDaAtualizacao()

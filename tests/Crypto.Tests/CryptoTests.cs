@@ -10,7 +10,7 @@ namespace Crypto.Tests
 {
     public class CryptoTests
     {
-        // J-015-1: Rijndael keys made, a text encrypted and decrypted, the keys wrapped by the certificate's RSA
+        // Rijndael keys made, a text encrypted and decrypted, the keys wrapped by the certificate's RSA
         [Fact]
         public void TextEncryptedWithKeysWrappedByCertificateComesBackEqual()
         {
@@ -26,7 +26,7 @@ namespace Crypto.Tests
             Assert.Equal("Sócio 123; CPF 111.444.777-35", plain);
         }
 
-        // J-015-2: an encrypted text file written line by line and read back
+        // An encrypted text file written line by line and read back
         [Fact]
         public void LinesWrittenEncryptedAreReadBack()
         {
@@ -50,6 +50,29 @@ namespace Crypto.Tests
                 Assert.Equal("segunda linha", reader.ReadLine());
                 Assert.Null(reader.ReadLine());
                 reader.CloseFile();
+            }
+            finally
+            {
+                File.Delete(file);
+            }
+        }
+
+        // A writer holding only the public part of the certificate cannot read the keys of an
+        // existing file: it refuses to append rather than write lines no one can read back.
+        [Fact]
+        public void SemChavePrivadaNaoAcrescentaLinhasIlegiveis()
+        {
+            X509Certificate2 cert = TestCertificate.Make();
+            string file = Path.Combine(Path.GetTempPath(), Guid.NewGuid() + ".txt");
+            try
+            {
+                var writer = new CryptoStreamWriterHelper(cert);
+                writer.OpenFile(file, true);
+                writer.WriteLine("primeira linha");
+                writer.CloseFile();
+
+                var publico = new CryptoStreamWriterHelper(new X509Certificate2(cert.RawData));
+                Assert.Throws<CryptographicException>(() => publico.OpenFile(file, true));
             }
             finally
             {

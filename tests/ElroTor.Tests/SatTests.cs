@@ -52,7 +52,7 @@ namespace ElroTor.Tests
         }
 
         [Fact]
-        public void J060_1_VendaAutorizadaPeloSatECancelada()
+        public void VendaAutorizadaPeloSatECancelada()
         {
             var venda = _ambiente.Vender(_configuracao);
 
@@ -78,7 +78,7 @@ namespace ElroTor.Tests
         }
 
         [Fact]
-        public void J060_2_MenuSatConsultaOSatESuasSessoes()
+        public void MenuSatConsultaOSatESuasSessoes()
         {
             var menu = new MenuSat.MenuSat(_configuracao);
             var venda = _ambiente.Vender(_configuracao);
@@ -104,7 +104,7 @@ namespace ElroTor.Tests
         }
 
         [Fact]
-        public void J060_3_XmlDaVendaNoLeiauteDoCFe()
+        public void XmlDaVendaNoLeiauteDoCFe()
         {
             var xml = XDocument.Load(_ambiente.Venda(_configuracao).GerarXmlEnvioVenda());
 
@@ -125,7 +125,7 @@ namespace ElroTor.Tests
         [Theory]
         [InlineData("BEMATECH 4200 TH", "MP2032_COM7.txt")]
         [InlineData("DARUMA DR700", "DarumaDual_COM7.txt")]
-        public void J060_4_ExtratoImpressoNaMiniImpressora(string modelo, string arquivoImpressora)
+        public void ExtratoImpressoNaMiniImpressora(string modelo, string arquivoImpressora)
         {
             _configuracao.Impressora.ModeloImpressora = modelo;
             _configuracao.Impressora.ImprimeQrCodeNativo = true;
@@ -140,8 +140,27 @@ namespace ElroTor.Tests
             Assert.Contains(venda.Chave.Substring(3) + "|" + venda.DataHoraEmissao + "|10.00|12345678909|" + venda.AssinaturaQRCode, impresso);
         }
 
+        // The QR code as an image goes straight to the Daruma, after the receipt text queued before it
         [Fact]
-        public void J060_7_RetornoDoSatComErroTrazAMensagemDaTabelaEFicaNoLog()
+        public void QrCodeEmImagemSaiDepoisDoTextoNaDaruma()
+        {
+            _configuracao.Impressora.ModeloImpressora = "DARUMA DR700";
+            _configuracao.Impressora.ImprimeQrCodeNativo = false;
+            var venda = _ambiente.Vender(_configuracao);
+            var cfe = Autorizado(venda);
+            int inicio = File.Exists("DarumaDual_COM7.txt") ? File.ReadAllBytes("DarumaDual_COM7.txt").Length : 0;
+
+            new CFe(_configuracao).GerarExtratoImpressao(cfe, false);
+
+            byte[] arquivo = File.ReadAllBytes("DarumaDual_COM7.txt");
+            string impresso = Encoding.UTF8.GetString(arquivo, inicio, arquivo.Length - inicio);
+            int total = impresso.IndexOf("TOTAL R$ 10,00");
+            Assert.True(total >= 0);
+            Assert.True(impresso.IndexOf("QRCode" + venda.Chave.Substring(3)) > total);
+        }
+
+        [Fact]
+        public void RetornoDoSatComErroTrazAMensagemDaTabelaEFicaNoLog()
         {
             var venda = _ambiente.Vender(_configuracao);
             var outra = _ambiente.Vender(_configuracao);
@@ -154,6 +173,24 @@ namespace ElroTor.Tests
             Assert.Contains("|07002|", File.ReadAllText("C:/Ms/Misterchefnet/SAT/LogOperacao/LogErroSat.log"));
             Assert.Equal("07000", Cancelar(outra.Chave).CodigoRetorno);
             Assert.Throws<SatException>(() => Cancelar(outra.Chave));
+        }
+
+        // A wrong activation code gets a reply of the five header fields only
+        [Fact]
+        public void RespostaSoDeCabecalhoAoCodigoDeAtivacaoErrado()
+        {
+            var sat = new SatGenerico(AmbienteSat.Dll);
+
+            var associacao = sat.AssociarAssinatura(new AssociacaoAssinatura { CodigoAtivacao = "87654321", NumeroSessao = _configuracao.ObterNumeroSessao(AmbienteSat.Conexao),
+                CnpjDesenvolvedoraECliente = "1671611400017211222333000181", AssinaturaCnpj = "assinatura" });
+            var log = sat.ExtrairLogs(new ExtracaoLog { CodigoAtivacao = "87654321", NumeroSessao = _configuracao.ObterNumeroSessao(AmbienteSat.Conexao) });
+            var teste = sat.TesteFimAFim(new TesteEnvioDadosVenda { CodigoAtivacao = "87654321", NumeroSessao = _configuracao.ObterNumeroSessao(AmbienteSat.Conexao), DadosVendaXML = "" });
+
+            Assert.Equal("13001", associacao.CodigoRetorno);
+            Assert.Equal("15001", log.CodigoRetorno);
+            Assert.Null(log.ArquivoRegistroOperacaoSat);
+            Assert.Equal("09001", teste.CodigoRetorno);
+            Assert.Null(teste.Chave);
         }
     }
 }

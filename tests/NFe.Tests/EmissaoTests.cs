@@ -81,7 +81,7 @@ namespace NFe.Tests
             }
         }
 
-        // J-065-3: the recipient is picked from the clients found by name (Clientes_Destinatario_Carrega_Grade).
+        // The recipient is picked from the clients found by name (Clientes_Destinatario_Carrega_Grade).
         [Fact]
         public void SelecionarDestinatario()
         {
@@ -93,7 +93,7 @@ namespace NFe.Tests
             Assert.Equal(3550308, form.ClienteSelecionado.Endereco.MunicipioNumeroIBGE);
         }
 
-        // J-065-2 (with J-065-4): a note of the seeded type for the seeded client and product,
+        // A note of the seeded type for the seeded client and product,
         // issued from the screen: its items are saved, its XML signed in the outgoing folder, and
         // the store's number advanced.
         [Fact]
@@ -124,7 +124,7 @@ namespace NFe.Tests
             }
         }
 
-        // J-065-6: coupon 93050 of 5 March 2024 (the till's log holds its item of the seeded product)
+        // Coupon 93050 of 5 March 2024 (the till's log holds its item of the seeded product)
         // is referenced from the referenced-documents tab: the coupon's item comes to the note's
         // products with the product's data and the coupon's quantity and value.
         [Fact]
@@ -165,6 +165,30 @@ namespace NFe.Tests
                 Assert.Equal("SUCO DE UVA 1L", item.Produto.Descricao);
                 Assert.Equal(3m, item.Quantidade);
                 Assert.Equal(37.5m, item.ValorLiquido);
+            }
+            finally
+            {
+                Ambiente.Consulta("DELETE FROM [ECF Item Log Local] WHERE [COO] = 93050");
+            }
+        }
+
+        // The same coupon referenced under a note type whose settings (TIPONF_CFOP) were never filled
+        // in: its item comes without the type's ICMS defaults, and still loads.
+        [Fact]
+        public void ReferenciarCupomFiscalDeTipoSemConfiguracao()
+        {
+            Ambiente.Consulta("DELETE FROM [ECF Item Log Local] WHERE [COO] = 93050; INSERT INTO [ECF Item Log Local] ([Nº Serie ECF], [Nº ECF], [Nº Loja], [COO], [Numero Item], [Código Item], [Nome Item], [Quantidade], [Valor Unitario], [Valor Liquido], [Data Movimento], [Cancelado]) " +
+                $"VALUES ('93050', 1, 1, 93050, 1, {Produto}, 'SUCO DE UVA 1L', 3, 12.5, 37.5, '2024-03-05', 'N'); DELETE FROM [TIPONF_CFOP] WHERE [ID_TIPO_NOTA] = {TipoNota + 1}");
+            NFe.Util.SessionMisterChef.CodigoLojaSelecionada = 1;
+            NFe.Util.SessionMisterChef.CarregarEmitentePadrao();
+            NFe.Util.SessionMisterChef.CarregarConfiguracaoTipoNota(TipoNota + 1);
+            try
+            {
+                var itens = new NFe.Business.CupomReferenciado().ObtemItensCompletoCupomReferenciado(new CupomReferenciadoDTO { NumeroCupom = 93050, DataEmissao = new DateTime(2024, 3, 5) });
+                var item = Assert.Single(itens);
+                Assert.Equal(Produto.ToString(), item.Produto.Codigo);
+                Assert.Equal(3m, item.Quantidade);
+                Assert.Null(item.ICMS);
             }
             finally
             {

@@ -29,7 +29,7 @@ namespace RenroNex.Tests
 
     public class XMLParseHelperTests
     {
-        // J-056-3: an object to XML and back, also from base64
+        // An object to XML and back, also from base64
         [Fact]
         public void ObjetoViraXmlEVolta()
         {
@@ -49,7 +49,7 @@ namespace RenroNex.Tests
             Assert.Equal(pedido.Data, lido.Data);
         }
 
-        // J-056-3: the safe read of a node found by its name
+        // The safe read of a node found by its name
         [Fact]
         public void LeituraSeguraPreenchePorNomeDeElementoAtributoELista()
         {
@@ -73,6 +73,19 @@ namespace RenroNex.Tests
 
             Assert.Null(XMLParseHelper.FindNodeByName(doc.DocumentElement, "retorno"));
             Assert.Null(XMLParseHelper.ConverterXMLBase64ParaObjectSafe<Pedido>(" "));
+        }
+
+        // The safe read of a whole document, which begins with its XML declaration
+        [Fact]
+        public void LeituraSeguraDeDocumentoComDeclaracao()
+        {
+            string xml = "<?xml version=\"1.0\" encoding=\"utf-8\"?><Pedido id=\"9\"><cliente>Rui</cliente><Pago>true</Pago></Pedido>";
+
+            Pedido pedido = XMLParseHelper.ConverterXMLBase64ParaObjectSafe<Pedido>(Convert.ToBase64String(Encoding.UTF8.GetBytes(xml)));
+
+            Assert.Equal(9, pedido.Id);
+            Assert.Equal("Rui", pedido.Cliente);
+            Assert.True(pedido.Pago);
         }
     }
 }

@@ -127,8 +127,7 @@ namespace Pelvatra.PowerTouch
 		{
 			get
 			{
-				System.Drawing.Color temp_Return = m_crMenuBackColor;
-				return temp_Return;
+				return m_crMenuBackColor;
 			}
 			set
 			{
@@ -142,8 +141,7 @@ namespace Pelvatra.PowerTouch
 		{
 			get
 			{
-				System.Drawing.Color temp_Return = m_crMenuSidebarColor;
-				return temp_Return;
+				return m_crMenuSidebarColor;
 			}
 			set
 			{
@@ -157,8 +155,7 @@ namespace Pelvatra.PowerTouch
 		{
 			get
 			{
-				System.Drawing.Color temp_Return = m_crMenuSeparatorColor;
-				return temp_Return;
+				return m_crMenuSeparatorColor;
 			}
 			set
 			{
@@ -172,8 +169,7 @@ namespace Pelvatra.PowerTouch
 		{
 			get
 			{
-				System.Drawing.Color temp_Return = m_crMenuForeColor;
-				return temp_Return;
+				return m_crMenuForeColor;
 			}
 			set
 			{
@@ -187,8 +183,7 @@ namespace Pelvatra.PowerTouch
 		{
 			get
 			{
-				System.Drawing.Color temp_Return = m_crMenuSelectionBackColor;
-				return temp_Return;
+				return m_crMenuSelectionBackColor;
 			}
 			set
 			{
@@ -208,7 +203,7 @@ namespace Pelvatra.PowerTouch
 			{
 				// The previous font is disposed before the new one is stored. A font shared with
 				// another control or object would be disposed under it as well.
-				if (m_fntMenuFont != null)
+				if (m_fntMenuFont != null && m_fntMenuFont != value)
 				{
 					m_fntMenuFont.Dispose();
 				}
@@ -269,8 +264,7 @@ namespace Pelvatra.PowerTouch
 		{
 			get
 			{
-				System.Drawing.Color temp_Return = m_crMenuSelectionForeColor;
-				return temp_Return;
+				return m_crMenuSelectionForeColor;
 			}
 			set
 			{
@@ -291,7 +285,7 @@ namespace Pelvatra.PowerTouch
 				// The parent and owner are re-set on every read, so a collection replaced or
 				// deserialized by the designer always points back at this button before items are
 				// added or edited.
-				m_miMenuItems.SetParentMenuItem((PowerButtonMenuItem)null);
+				m_miMenuItems.SetParentMenuItem(null);
 				m_miMenuItems.SetOwner(this);
 
 				return m_miMenuItems;
@@ -318,7 +312,7 @@ namespace Pelvatra.PowerTouch
 			set
 			{
 
-				if (((System.Object) value) == null)
+				if (value == null)
 				{
 					m_ilImageList = null;
 				}
@@ -653,12 +647,12 @@ namespace Pelvatra.PowerTouch
 
 							if (bLastState == false)
 							{
-								base.OnMouseEnter((System.EventArgs) null);
+								base.OnMouseEnter(null);
 
 								// A MouseEnter handler may dispose the button. Once that has
 								// happened, the own-class OnMouseEnter and the popup must not run.
 								if (m_bDisposed == true) return;
-								this.OnMouseEnter((System.EventArgs) null);
+								this.OnMouseEnter(null);
 							}
 							TrackPelvatraPopupMenu();
 						}
@@ -705,7 +699,6 @@ namespace Pelvatra.PowerTouch
 
 			// Only the first PowerButton found in control order with an open menu is returned,
 			// searching depth-first. Null means none is open.
-			var tempIsOpenedMenuOfTypePowerButton = default(PowerButton);
 			Control ctlControl = null;
 
 
@@ -715,11 +708,11 @@ namespace Pelvatra.PowerTouch
 			}
 
 			int i = 0;
-			if (0 < ((Control) ctlParent).Controls.Count)
+			if (0 < ctlParent.Controls.Count)
 			{
 				do
 				{
-					ctlControl = ((Control) ctlParent).Controls[i];
+					ctlControl = ctlParent.Controls[i];
 
 					// The check uses the exact type name, so subclasses of PowerButton are neither
 					// found nor recursed into.
@@ -743,10 +736,10 @@ namespace Pelvatra.PowerTouch
 						}
 					}
 					i++;
-				} while (!(i >= ((Control) ctlParent).Controls.Count));
+				} while (!(i >= ctlParent.Controls.Count));
 			}
 
-			return tempIsOpenedMenuOfTypePowerButton;
+			return null;
 		}
 
 
@@ -766,11 +759,11 @@ namespace Pelvatra.PowerTouch
 			int i = 0;
 			// pActiveForm must not be null. Unlike IsOpenedMenuOfTypePowerButton, this method does
 			// not check for null.
-			if (0 < ((Control) pActiveForm).Controls.Count)
+			if (0 < pActiveForm.Controls.Count)
 			{
 				do
 				{
-					ctlControl = ((Control) pActiveForm).Controls[i];
+					ctlControl = pActiveForm.Controls[i];
 					if (ctlControl != null)
 					{
 						// Any control with children is only searched inside and is never itself
@@ -792,7 +785,7 @@ namespace Pelvatra.PowerTouch
 						}
 					}
 					i++;
-				} while (!(i >= ((Control) pActiveForm).Controls.Count));
+				} while (!(i >= pActiveForm.Controls.Count));
 			}
 
 			return null;

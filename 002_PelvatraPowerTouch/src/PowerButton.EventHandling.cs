@@ -262,8 +262,8 @@ namespace Pelvatra.PowerTouch
             IntPtr handle = this.Handle;
             // The device context from GetDC must be released on every path. Nothing in between
             // returns, so ReleaseDC at the end always runs.
-            CWnd* control = Module.qv(handle.ToInt32());
-            CDC* cdc = Module.qu(Module.GetDC(control->m_hWnd));
+            CWnd* control = Module.CWndFromHandle(handle.ToInt32());
+            CDC* cdc = Module.CdcFromHandle(Module.GetDC(control->m_hWnd));
             // XP-like and themed system looks draw focus into the face, so the whole button is
             // redrawn first. Transparent buttons skip this and only get the focus border.
             if (((m_nFlatStyle == PowerButtonEnum.asdFlatStyle.XPStyle) || (this.IsXPPopupApplicable() == true)) || ((m_nFlatStyle == PowerButtonEnum.asdFlatStyle.System) && (SystemIsStandard() == false)))
@@ -284,7 +284,7 @@ namespace Pelvatra.PowerTouch
         {
             this.Invalidate();
             IntPtr handle = this.Handle;
-            CWnd* control = Module.qv(handle.ToInt32());
+            CWnd* control = Module.CWndFromHandle(handle.ToInt32());
             // Losing focus ends any keyboard or mouse press in progress. Without this the button
             // could stay drawn as pressed after focus moves away.
             this.m_bMenuPressed = false;
@@ -300,7 +300,7 @@ namespace Pelvatra.PowerTouch
             }
             this.m_bMousePressed = false;
             this.m_bMouseButtonDown = false;
-            CDC* cdc = Module.qu(Module.GetDC(control->m_hWnd));
+            CDC* cdc = Module.CdcFromHandle(Module.GetDC(control->m_hWnd));
             // Passing 0 erases the focus border that OnGotFocus drew with 1.
             this.DrawFocusBorder(cdc, 0);
             this.DrawTheButton();
@@ -397,7 +397,7 @@ namespace Pelvatra.PowerTouch
             {
                 IntPtr tipHwnd;
                 IntPtr handle = this.Handle;
-                CWnd* tip = Module.qv(handle.ToInt32());
+                CWnd* tip = Module.CWndFromHandle(handle.ToInt32());
                 Rectangle ClientRect = ClientRectangle;
                 Point point = new Point(e.X, e.Y);
                 bool MouseIn = false;
@@ -430,7 +430,7 @@ namespace Pelvatra.PowerTouch
                     }
                     if (bCaptureChanged)
                     {
-                        Module.qv(Module.SetCapture(tip->m_hWnd));
+                        Module.CWndFromHandle(Module.SetCapture(tip->m_hWnd));
                     }
                 }
                 else if ((((m_bActive && this.m_bMouseButtonDown) && MouseIn) && !this.m_bMouseIn))
@@ -453,7 +453,7 @@ namespace Pelvatra.PowerTouch
                     }
                     if (flag2)
                     {
-                        Module.qv(Module.SetCapture(tip->m_hWnd));
+                        Module.CWndFromHandle(Module.SetCapture(tip->m_hWnd));
                     }
                 }
                 else if ((((m_bActive && !this.m_bMouseIn) && (!this.m_bMouseButtonDown && m_bIsMouseInSoundApplicable)) && MouseIn))
@@ -589,8 +589,8 @@ namespace Pelvatra.PowerTouch
         protected override bool ProcessCmdKey(ref System.Windows.Forms.Message msg, Keys keyData)
         {
             // Enter opens the drop-down menu only when the button is active, enabled, visible and
-            // has at least one item. Otherwise false lets the form handle Enter, for example as
-            // the AcceptButton.
+            // has at least one item. Otherwise the base handling lets the form handle Enter, for
+            // example as the AcceptButton.
             if ((m_bMenu && (m_miMenuItems != null)) && ((m_miMenuItems.Count > 0) && ((m_nMenuButtonStyle == PowerButtonEnum.asdMenuButtonStyle.DropdownMenu) && ((m_bActive) && (keyData == Keys.Return)))))
             {
                 IntPtr irtTestHwnd = this.Handle;
@@ -604,7 +604,7 @@ namespace Pelvatra.PowerTouch
                     }
                 }
             }
-            return false;
+            return base.ProcessCmdKey(ref msg, keyData);
         }
 
         protected override void OnDoubleClick(EventArgs e)
@@ -788,7 +788,7 @@ namespace Pelvatra.PowerTouch
                 {
                     if (m_nMenuButtonStyle == PowerButtonEnum.asdMenuButtonStyle.DropdownList)
                     {
-                        if (MenuButtonSize.Contains(pt))
+                        if (MenuButtonBounds.Contains(pt))
                         {
                             base.OnMouseDown(e);
                             if (m_bDisposed)
@@ -831,7 +831,7 @@ namespace Pelvatra.PowerTouch
                 // With no context menu the right press captures the mouse, and OnMouseUp releases
                 // it.
                 IntPtr hWnd = this.Handle;
-                CWnd* control2 = Module.qv(hWnd.ToInt32());
+                CWnd* control2 = Module.CWndFromHandle(hWnd.ToInt32());
                 Module.SetCapture(control2->m_hWnd);
                 base.OnMouseDown(e);
             }
@@ -1042,10 +1042,10 @@ namespace Pelvatra.PowerTouch
                 byte translucentStyle = (byte)this.m_nTranslucentStyle;
                 if ((translucentStyle > 0) && (translucentStyle <= 2))
                 {
-                    // Translucent styles 1 and 2 add 0x20 to the window style when the handle is
-                    // created. A style changed later only takes effect once the handle is created
-                    // again.
-                    createParams.Style |= 0x20;
+                    // Translucent styles 1 and 2 add 0x20 to the extended window style when the
+                    // handle is created. A style changed later only takes effect once the handle is
+                    // created again.
+                    createParams.ExStyle |= 0x20;
                 }
                 return createParams;
             }
