@@ -117,7 +117,7 @@ namespace Fiscal.ClassesSped
                 strRetorno = String.Format("|{0}|{1}|{2}|{3}|{4}|{5}|{6}|{7}|{8}|{9}|",
                                        this.REG,
                                        this.CST_COFINS.SetPadraoSped(TipoDadoEFD.NUMERICO       , 3, 0, true),
-                                       this.COD_ITEM,
+                                       this.COD_ITEM.SetPadraoSped(),
                                        this.VL_ITEM.SetPadraoSped(TipoDadoEFD.NUMERICO          , 3, 0, true),
                                        this.VL_BC_COFINS.SetPadraoSped(TipoDadoEFD.NUMERICO     , 3, 0, true),
                                        this.ALIQ_COFINS.SetPadraoSped(TipoDadoEFD.NUMERICO      , 3, 0, true),
