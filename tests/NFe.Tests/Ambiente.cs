@@ -85,7 +85,9 @@ namespace NFe.Tests
             relogio.Tick += (s, e) =>
             {
                 if (!feito) { feito = true; form.BeginInvoke(new Action(() => { try { passos(); } catch (Exception ex) { textos.Add(ex.ToString()); } finally { terminado = true; } })); return; }
-                foreach (var caixa in Application.OpenForms.Cast<Form>().Where(f => f != form && !atendidas.Contains(f)).ToList())
+                // a screen that has set its DialogResult is closing itself (Mono closes it once its loop
+                // runs again, which may come after this tick)
+                foreach (var caixa in Application.OpenForms.Cast<Form>().Where(f => f != form && !atendidas.Contains(f) && f.DialogResult == DialogResult.None).ToList())
                 {
                     // a screen the job opens (not a message box) is answered by the next of telas
                     if (!(caixa.GetType().Namespace ?? "").StartsWith("System.Windows.Forms") && atendidas.Count < telas.Length)
