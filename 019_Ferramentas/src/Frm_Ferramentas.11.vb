@@ -23,10 +23,14 @@ Partial Public Class Frm_Ferramentas
             For Each p In x
                 colectionprocess.Add(p, p.Id.ToString)
 
-                If UCase(p.ProcessName) = UCase(aplicativo) Then
-                    p.Kill()
-                    Frm_FuncoesFerramentas.Sleep(500)
-                End If
+                Try
+                    If UCase(p.ProcessName) = UCase(aplicativo) Then
+                        p.Kill()
+                        Frm_FuncoesFerramentas.Sleep(500)
+                    End If
+                Catch ex As InvalidOperationException
+                    ' the process ended after the list was taken (Mono reads its name only now): nothing to end
+                End Try
             Next
             retorno = True
         Catch ex As Exception
