@@ -85,6 +85,7 @@ Partial Public Class FerramentasTests
         ' the database's files as the program and the stand-in both see them
         Dim dados = Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Dados")
         Dim vistos = {"MISTERCHEFNET.MDF", "MISTERCHEFNET_log.LDF"}.Select(Function(n) Vista("C:/Ms/MisterChefNet/Dados/" & n)).ToList()
+        Directory.CreateDirectory(Path.GetDirectoryName(vistos(0)))
         For Each visto In vistos
             Executa("ln", "-sfn """ & Path.Combine(dados, Path.GetFileName(visto)) & """ """ & visto & """")
         Next
