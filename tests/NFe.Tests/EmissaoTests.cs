@@ -12,8 +12,8 @@ namespace NFe.Tests
 {
     /// <summary>
     /// The NF-e screen's jobs on rows the tests seed: a client and a product of store 1, the product's
-    /// CFOP, a note type (Tipo Nota) with its CFOP settings, and store 1's NF-e data (series, regime,
-    /// current number, certificate), put back after each test.
+    /// CFOP unless one is there, a note type (Tipo Nota) with its CFOP settings, and store 1's NF-e
+    /// data (series, regime, current number, certificate), put back after each test.
     /// </summary>
     public class EmissaoTests : IDisposable
     {
@@ -33,7 +33,7 @@ namespace NFe.Tests
                 $"VALUES ({Produto}, 1, 'SUCO DE UVA 1L', 'BEBIDAS', 'SUCOS', 'UN', 12.5, 6, 22029900, '5102', 18, '000', '01', '01', 1.65, 7.6, 'PERCENTUAL', 'PERCENTUAL', '00', 'T', 0, 0, 0, 1.69, 2.25, 0, 13.45, 18, 0, 'IBPT', 'A1B2C3', 0, 0); " +
                 "INSERT INTO [CST] ([Codigo], [Origem], [DigitoCST], [Grupo], [Nome CST], [Operador], [CalculoAutomatico], [ObrigatoriedadeBaseCalculo], [ObrigatoriedadeReducaoBaseCalculo], [ObrigatoriedadeAliquota], [OrdemTagXML], [ComporBaseCalculoNota]) " +
                 "VALUES ('000', '0', '00', '00', 'TRIBUTADA INTEGRALMENTE', 'NFe.Tests', 1, 2, 0, 2, 2, 1); " +
-                "INSERT INTO [CFOP] ([Código CFOP], [Nome CFOP], [Operador], [FinalidadeNFe]) VALUES ('5102', 'VENDA DE MERCADORIA ADQUIRIDA', 'NFe.Tests', 1); " +
+                "IF NOT EXISTS (SELECT 1 FROM [CFOP] WHERE [Código CFOP] = '5102') INSERT INTO [CFOP] ([Código CFOP], [Nome CFOP], [Operador], [FinalidadeNFe]) VALUES ('5102', 'VENDA DE MERCADORIA ADQUIRIDA', 'NFe.Tests', 1); " +
                 "INSERT INTO [CST PIS] ([Loja], [Código CST], [Nome CST], [CalculoAutomatico], [ObrigatoriedadeInformacoesFiscais], [BloquearTipoCalculo], [Grupo]) VALUES (-1, '01', 'ALIQUOTA BASICA', 1, 2, 0, 3); " +
                 $"INSERT INTO [TipoNota] ([Codigo], [Saida], [Descricao]) VALUES ({TipoNota}, 1, 'VENDA NFE TESTE'); " +
                 "INSERT INTO [TIPONF_CFOP] ([ID_TIPO_NOTA], [NATUREZA_OPERACAO], [COD_CFOP_TRIB], [COD_CFOP_SUBS], [COD_CFOP_SERV], [TipoDoc], [FinalidadeNFe], [MovimentaEstoque], [RealizaRecebimento], [Tributado], [TributadoPISCOFINS], [COD_CST]) " +
