@@ -58,6 +58,9 @@ namespace PedidosOnlineHub
         /// </summary>
         public static IDisposable Iniciar(string url)
         {
+            // a resolver of its own for each start: a stopped server disposes the one it used (its
+            // message bus), and a hub served again on that one never starts a connection
+            GlobalHost.DependencyResolver = new DefaultDependencyResolver();
             return WebApp.Start(url, app =>
             {
                 app.Use(async (contexto, proximo) =>
