@@ -64,14 +64,21 @@ Public Class ClassesFiscaisTests
     ' PC's; its serial is then checked against the licence, absent here, and refused
     <Fact>
     Public Sub IdentidadeLidaESerieConferidaComALicenca()
-        Assert.True(ecf.ValidaLigadoECF(Modelo, False))
-        Dim memoria = File.ReadAllText("BemaFI32.ecf").Split(" "c)
-        Assert.Equal(memoria(1), ecf.CNPJMFD(Modelo))
-        Assert.True(ecf.dataCompara(Modelo))
-        Dim aceita As Boolean = True
-        Dim mensagens = Ambiente.FechandoMensagens(Sub() aceita = ecf.serieCompara(Modelo, False, "SP", True))
-        Assert.False(aceita)
-        Assert.NotEmpty(mensagens)
+        ' the printer's memory with a CNPJ of the test's own, the one before put back after
+        Dim anterior = If(File.Exists("BemaFI32.ecf"), File.ReadAllText("BemaFI32.ecf"), Nothing)
+        File.WriteAllText("BemaFI32.ecf", "BE091010100011234567 11222333000181 110042490114 0 0 0 1 0 0 0 0 0 0 0 0 0" & vbLf)
+        Try
+            Assert.True(ecf.ValidaLigadoECF(Modelo, False))
+            Dim memoria = File.ReadAllText("BemaFI32.ecf").Split(" "c)
+            Assert.Equal(memoria(1), ecf.CNPJMFD(Modelo))
+            Assert.True(ecf.dataCompara(Modelo))
+            Dim aceita As Boolean = True
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() aceita = ecf.serieCompara(Modelo, False, "SP", True))
+            Assert.False(aceita)
+            Assert.NotEmpty(mensagens)
+        Finally
+            If anterior Is Nothing Then File.Delete("BemaFI32.ecf") Else File.WriteAllText("BemaFI32.ecf", anterior)
+        End Try
     End Sub
 
     ' At start-up a receipt left open on the printer is cancelled
