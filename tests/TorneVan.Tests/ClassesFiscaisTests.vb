@@ -35,6 +35,8 @@ Public Class ClassesFiscaisTests
     Private Function Imprimindo(ByVal job As Action) As String()
         Dim antes As Integer = If(File.Exists("BemaFI32.txt"), File.ReadAllLines("BemaFI32.txt").Length, 0)
         Assert.Empty(Ambiente.FechandoMensagens(Sub() job()))
+        ' the stand-in makes its print log at its first print
+        If Not File.Exists("BemaFI32.txt") Then Return New String() {}
         Return File.ReadAllLines("BemaFI32.txt").Skip(antes).ToArray()
     End Function
 
