@@ -114,6 +114,9 @@ namespace ImportadorFechamentoCaixa.Tests
             }
             var ftp = Ftp.Servidor.Iniciar(raiz, porta, "loja", "s3nha");
             string anterior = Environment.CurrentDirectory;
+            // the window puts WinForms' synchronization context on the test's thread; xunit's own
+            // is put back, or xunit's wait after the test is queued where no loop runs it
+            SynchronizationContext contexto = SynchronizationContext.Current;
             Environment.CurrentDirectory = pasta;
             try
             {
@@ -133,6 +136,7 @@ namespace ImportadorFechamentoCaixa.Tests
             }
             finally
             {
+                SynchronizationContext.SetSynchronizationContext(contexto);
                 Environment.CurrentDirectory = anterior;
                 ftp.StopAsync(CancellationToken.None).Wait();
             }
