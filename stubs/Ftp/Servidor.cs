@@ -45,8 +45,14 @@ namespace Ftp
             servicos.AddFtpServer(b => b.UseDotNetFileSystem());
             servicos.AddSingleton<IMembershipProvider>(usuarios);
             servicos.AddSingleton<IAccountDirectoryQuery>(usuarios);
-            IFtpServerHost host = servicos.BuildServiceProvider().GetRequiredService<IFtpServerHost>();
+            ServiceProvider provedor = servicos.BuildServiceProvider();
+            IFtpServerHost host = provedor.GetRequiredService<IFtpServerHost>();
+            // the server counts as started before its port listens: the listener's start is waited for
+            IFtpServer servidor = provedor.GetRequiredService<IFtpServer>();
+            ManualResetEventSlim ouvindo = new ManualResetEventSlim();
+            servidor.ListenerStarted += (s, e) => ouvindo.Set();
             host.StartAsync(CancellationToken.None).Wait();
+            while (!ouvindo.Wait(100) && servidor.Status != FtpServiceStatus.Stopped) { }
             return host;
         }
 
