@@ -373,12 +373,28 @@ Public Class FidelidadeTests
         f.GetType().GetMethod("btnMenu_Continua_ItemClick", Flags).Invoke(f, {Nothing, Nothing})
     End Sub
 
+    ' Mono's web-service client now and then hands the end of a call to the synchronization context
+    ' of the thread that waits for it: with WinForms' context there (the screens' thread) the call
+    ' waits out its 60 s timeout. The calls to the test's service are made without that context.
+    Private Shared Function SemContextoDoWinForms() As Threading.SynchronizationContext
+        Dim contexto = Threading.SynchronizationContext.Current
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+        Return contexto
+    End Function
+
+    Private Shared Sub ComContextoDoWinForms(ByVal contexto As Threading.SynchronizationContext)
+        WindowsFormsSynchronizationContext.AutoInstall = True
+        Threading.SynchronizationContext.SetSynchronizationContext(contexto)
+    End Sub
+
     ' A sale's points sent to Fidelidade Web (15 for 30,00), then Imprimir Saldo
     ' Fidelidade at the table screen: the consumer identified by CPF and the balance the service
     ' keeps for him shown
     <Fact>
     Public Sub FidelidadeWebPontosEnviadosESaldoMostrado()
         Dim servico = Global.FidelidadeWeb.Servico.Iniciar("http://127.0.0.1:" & Porta & "/", Token, pasta)
+        Dim contexto = SemContextoDoWinForms()
         Try
             FidelidadeWebConfigurada(Porta)
             EnviaPontosDaVenda(Guid.NewGuid())
@@ -386,6 +402,7 @@ Public Class FidelidadeTests
             Assert.Contains("CPF: " & Cpf & vbCrLf & "Saldo de Pontos: 15", mensagens)
         Finally
             servico.Close()
+            ComContextoDoWinForms(contexto)
         End Try
         Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [FidelidadeWebFilaReenvio] WHERE [LojaId] = " & LojaFidelidade).Rows.Count)
     End Sub
@@ -397,6 +414,7 @@ Public Class FidelidadeTests
     Public Sub FidelidadeWebEstornoDosPontos()
         Dim venda = Guid.NewGuid()
         Dim servico = Global.FidelidadeWeb.Servico.Iniciar("http://127.0.0.1:" & Porta & "/", Token, pasta)
+        Dim contexto = SemContextoDoWinForms()
         Try
             FidelidadeWebConfigurada(Porta)
             EnviaPontosDaVenda(venda)
@@ -406,6 +424,7 @@ Public Class FidelidadeTests
             Assert.Equal(FidelidadeWebClasses.TipoRetornoEnum.EstornarLancamento_Falha_NaoPossuiPontosLancados, TalraRel.FidelidadeWeb.EstornoPontoFidelidade(venda, Cpf))
         Finally
             servico.Close()
+            ComContextoDoWinForms(contexto)
         End Try
         Assert.Equal(FidelidadeWebClasses.TipoRetornoEnum.ResgatarPontoFalha_VendaMigradaFilaEnvio, TalraRel.FidelidadeWeb.EstornoPontoFidelidade(venda, Cpf))
     End Sub
