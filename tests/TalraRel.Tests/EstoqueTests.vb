@@ -89,6 +89,11 @@ Public Class EstoqueTests
                               "VALUES (" & Pedido & ", GETDATE(), GETDATE(), " & linha(0) & ", 'TESTE I31', " & linha(1) & ", 0, '" & Fornecedor & "', " & CodigoFornecedor & ", " & linha(2) & ", " & CInt(linha(1)) * CInt(linha(2)) & ", 0, 1, 'TESTE I31 GRUPO', 'TESTE I31 SUBGRUPO')")
         Next
         If FuncoesDados.FRM_Compras.IsDisposed Then FuncoesDados.FRM_Compras = New FRM_Entrada_Compras
+        ' the payable's due date moves off a weekend (Financeiro, Fim de Semana): a weekday stays as given
+        Dim vencimento = Today.AddDays(30)
+        Do While vencimento.DayOfWeek = DayOfWeek.Saturday OrElse vencimento.DayOfWeek = DayOfWeek.Sunday
+            vencimento = vencimento.AddDays(1)
+        Loop
         Dim escolhe As Timer = Nothing
         Dim vistas As New List(Of String)
         Dim visualizacoes = FechaVisualizacoes(vistas)
@@ -103,7 +108,7 @@ Public Class EstoqueTests
                 Escreve(t, "txtSerieNota", "1")
                 Escreve(t, "txtDataEmissao", Today.ToShortDateString())
                 Escreve(t, "txtDataEntrada", Today.ToShortDateString())
-                Escreve(t, "txtDataVencimento", Today.AddDays(30).ToShortDateString())
+                Escreve(t, "txtDataVencimento", vencimento.ToShortDateString())
                 Escreve(t, "txtPlano1", "DESPESAS")
                 Escreve(t, "txtPlano2", "MERCADORIAS")
                 ' without the invoice's number the screen refuses
@@ -124,7 +129,7 @@ Public Class EstoqueTests
         Dim conta = Ambiente.Consulta("SELECT [Valor], [Data Vencimento], [Loja] FROM [Contas a Pagar] WHERE [Credor] = '" & Fornecedor & "'")
         Assert.Equal(1, conta.Rows.Count)
         Assert.Equal(50D, CDec(conta.Rows(0)("Valor")))
-        Assert.Equal(Today.AddDays(30), CDate(conta.Rows(0)("Data Vencimento")).Date)
+        Assert.Equal(vencimento, CDate(conta.Rows(0)("Data Vencimento")).Date)
     End Sub
 
     ' Produtos ▸ Inventário: the count of a group lists its products; the counted
