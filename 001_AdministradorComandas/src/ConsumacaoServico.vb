@@ -249,7 +249,7 @@ Module ConsumacaoServico
                                     InteiroAtual = Dr.Item("Contador Inteiros")
                                     ' Additional items do not move the tracked ID_FRACAO, so they
                                     ' do not start or end a fraction group.
-                                    If Not Dr.Item("Adicional") Then
+                                    If IsDBNull(Dr.Item("Adicional")) OrElse Not CBool(Dr.Item("Adicional")) Then
                                         IdFracao = CDbl(C_dblCampo(Dr.Item("ID_FRACAO")))
                                     End If
                                 End If
@@ -265,9 +265,10 @@ Module ConsumacaoServico
 
 
                 Catch ex As Exception
-                    ' Subtotal errors are shown and swallowed. The subtotal keeps whatever was
-                    ' summed so far, and the service and discount steps still run.
+                    ' Subtotal errors are shown and the function returns False, skipping the
+                    ' service and discount steps.
                     MsgBox(ex.Message, , Nothing)
+                    Exit Function
                 Finally
                     Con.Close()
                 End Try
@@ -401,7 +402,7 @@ Module ConsumacaoServico
                                         ' the service base built above.
                                         If IsDBNull(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Cobrar Consumação")) = False And OperacaoFRM = "Cartão" And Config.Config_Cartao_Cobrar_Consumacao And HabilitaServico Then
                                             If TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Cobrar Consumação") = False Then
-                                                totalServicoSemConsumacao = CDec(totalServicoSemConsumacao) + (CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Preço")) - descontoSocioTorcedor) - (IIf(descontoSocioTorcedor > 0, 0, CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Quantidade")) * CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Valor Desconto"))) + descontoComboSetor)
+                                                totalServicoSemConsumacao = CDec(totalServicoSemConsumacao) + (CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Quantidade")) * CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Preço")) - descontoSocioTorcedor) - (IIf(descontoSocioTorcedor > 0, 0, CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Quantidade")) * CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Valor Desconto"))) + descontoComboSetor)
                                             Else
 
                                                 totalServicoComConsumacao = totalServicoComConsumacao + ((CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Quantidade")) * CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Preço")) - descontoSocioTorcedor) - (IIf(descontoSocioTorcedor > 0, 0, CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Quantidade")) * CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Valor Desconto"))) + descontoComboSetor))
@@ -525,9 +526,9 @@ Module ConsumacaoServico
                                 TotalNao = TotalNao + CDec(tbl_ExecutaTotal.Rows(ContadorTotal).Item("Vendas"))
                             End If
                         Next
-                        ' Service is charged on the full minimum only when something was sold and
-                        ' the consumption items did not exceed it.
-                        If tbl_ExecutaTotal.Rows.Count > 0 AndAlso (Totalsim + TotalNao > 0 And Totalsim <= ArmazenaValorTotal) Then
+                        ' Service is charged on the full minimum only when a minimum exists,
+                        ' something was sold and the consumption items did not exceed it.
+                        If tbl_ExecutaTotal.Rows.Count > 0 AndAlso (Totalsim + TotalNao > 0 And Totalsim <= ArmazenaValorTotal And ArmazenaValorTotal > 0) Then
                             ArmazenaServicoFuncao = ArmazenaValorTotal
                         End If
                     End If
@@ -538,10 +539,10 @@ Module ConsumacaoServico
                     ArmazenaServicoFuncao = CDec(ArmazenaServicoFuncao) * CDec(Config.Config_Vendas_Valor_Servico)
 
                 Catch ex As Exception
-                    ' On error the service keeps its partial value and the discount step still
-                    ' runs.
+                    ' On error the function returns False without running the discount step.
                     MsgBox(ex.Message, , Nothing)
                     ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
+                    Exit Function
                 End Try
             End If
 
@@ -586,8 +587,7 @@ Module ConsumacaoServico
                     Exit Function
                 End If
             End If
-            ' True even when the subtotal or service block caught an error, because those catches
-            ' do not rethrow.
+            ' True only when the subtotal and service blocks completed without error.
             PropertyCalculaNumero = True
         Catch ex As Exception
             ' Any other error leaves the result False, as set at the start.
