@@ -21,8 +21,9 @@ Partial Class FRM_Adm
     Friend WithEvents BotaoFechar As System.Windows.Forms.Button
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Adm))
-        Me.Timer1 = New System.Windows.Forms.Timer()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.ListView1 = New System.Windows.Forms.ListView()
         Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader()
         Me.BotaoFechar = New System.Windows.Forms.Button()
