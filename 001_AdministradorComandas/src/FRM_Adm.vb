@@ -129,7 +129,7 @@ Public Class FRM_Adm
         Dim resposta As String
         'Verificando se chegou uma solicitação nova
         Dim di As New DirectoryInfo("C:\Ms\Comandas\")
-        Dim itens As New ListView.ListViewItemCollection(ListView1)
+        Dim itens As New Generic.List(Of ListViewItem)
         For Each arq In di.GetFiles("*.txt")
 
             itens.Add(New ListViewItem(arq.Name, 0))
@@ -138,11 +138,11 @@ Public Class FRM_Adm
         If ListView1.InvokeRequired Then
             ListView1.Invoke(Sub()
                                  ListView1.Items.Clear()
-                                 ListView1.Items.AddRange(itens)
+                                 ListView1.Items.AddRange(itens.ToArray())
                              End Sub)
         Else
             ListView1.Items.Clear()
-            ListView1.Items.AddRange(itens)
+            ListView1.Items.AddRange(itens.ToArray())
 
         End If
         but = di.GetFiles("*.txt")
@@ -302,6 +302,7 @@ Public Class FRM_Adm
                     Catch ex As Exception
                         ComCLS.cErro.GravaLogErro(ex, Me, "", False)
                         resposta = "0" & ComCLS.qln & ex.Message
+                        If cn IsNot Nothing Then cn.Dispose()
                         GoTo PULA
                     End Try
                     resposta = "1"
@@ -814,9 +815,9 @@ Public Class FRM_Adm
                         Dim request_BD = ReadLine(LeituraPocket, 1)
                         Dim request_CampoBD = ReadLine(LeituraPocket, 2)
                         Dim sqlStr As String = "SELECT " & vbNewLine
-                        sqlStr = sqlStr & " [" & request_CampoBD & "] " & vbNewLine
+                        sqlStr = sqlStr & " [" & Replace(request_CampoBD, "]", "]]") & "] " & vbNewLine
                         sqlStr = sqlStr & "FROM " & vbNewLine
-                        sqlStr = sqlStr & " [" & request_BD & "] " & vbNewLine
+                        sqlStr = sqlStr & " [" & Replace(request_BD, "]", "]]") & "] " & vbNewLine
 
                         Dim conn = Configuracoes.Config.ConexaoDados
                         If request_CampoBD.ToUpper.Contains("TEF") Or request_CampoBD.ToUpper = "RECEBIMENTOCOMANDA" Or request_CampoBD.ToUpper = "IMPRESSAOPENDENTE" Then
@@ -893,7 +894,7 @@ Public Class FRM_Adm
                     Try
                         Dim Crt As String
                         Crt = ReadLine(LeituraPocket, 1)
-                        Dim numeroCNPJ As String = Mid(arq.Name, 8, arq.Name.Length - 11)
+                        Dim numeroCNPJ As String = Util.Conversoes.Converters.crtNumero(Mid(arq.Name, 8, arq.Name.Length - 11))
                         Dim sql As String
                         sql = "Execute " & vbNewLine
                         sql = sql & " [Coletores_Select] " & vbNewLine
@@ -970,10 +971,10 @@ Public Class FRM_Adm
                                 If Util.Conversoes.Converters.CDbl2(txtRelatorio) >= Licenca_Pocket Then
                                     resposta = "Maximo de coletores atingido."
                                 Else
+                                    resposta = "1"
                                     If Not ClasseFuncoesGerais.InserirAtualizaRegistro(Configuracoes.Config.ConexaoDadosLocal, sqlStr, False) Then
                                         resposta = "Erro ao inserir registro"
                                     End If
-                                    resposta = "1"
                                 End If
                             Else
                                 If Licenca_Pocket > 0 Then
@@ -1161,7 +1162,7 @@ PULA:
         Dim dsAuxExisteNumctrl As DataSet
         Dim TotalItens As Decimal = 0
         Try
-            dsAuxExisteNumctrl = ComCLS.RetornaDataSet(Configuracoes.Config.ConexaoDados, "SELECT MAX([DATA/HORA]) 'DATA' FROM [MOVIMENTAÇÃO] WHERE MESA = " & nC & " AND TERMINAL = " & GPocket, False, True)
+            dsAuxExisteNumctrl = ComCLS.RetornaDataSet(Configuracoes.Config.ConexaoDados, "SELECT MAX([DATA/HORA]) 'DATA' FROM [MOVIMENTAÇÃO] WHERE MESA = " & Util.Conversoes.Converters.crtNumero(nC) & " AND TERMINAL = " & Util.Conversoes.Converters.crtNumero(GPocket), False, True)
             If Not IsDBNull(dsAuxExisteNumctrl.Tables(0).Rows(0)("DATA")) Then
                 Dim DataUltimoLanc As Date = Convert.ToDateTime(dsAuxExisteNumctrl.Tables(0).Rows(0)("DATA"))
                 Dim DataAtual As Date = DateTime.Now
@@ -1480,11 +1481,11 @@ ENCERRADO:
             For Each tabela As String In listaTabelas
                 'DELETA OS REGISTRA NO SERVIDOR LOCAL
                 If Not DeleteRegistro(ConexaoSql, tabela, Condicao(tabela)) Then
-                    MensagemErro = "Erro ao excluir " & tabela & "!" : Exit Function
+                    MensagemErro = "Erro ao excluir " & tabela & "!" : HabiltaConstraint(listaTabelas) : HabilitarTrigger(listaTabelas) : Exit Function
                 End If
                 'INSERI OS DADOS
                 If Not AtualizaRegistro(tabela, RetornaColunas(ConexaoSql, tabela), Condicao(tabela)) Then
-                    MensagemErro = "Erro ao copiar  " & tabela & "!" : Exit Function
+                    MensagemErro = "Erro ao copiar  " & tabela & "!" : HabiltaConstraint(listaTabelas) : HabilitarTrigger(listaTabelas) : Exit Function
                 End If
             Next
             'HABILITA AS CONSTRAINTS DE CHAVE ESTRANGEIRA
