@@ -3,7 +3,7 @@ Imports Util.Conversoes.Converters
 Imports Util.FileIO
 
 Module Funcoes_ADM
-    Public Declare Function GetWindow Lib "user32" (ByVal hwnd As Integer, ByVal wCmd As Short) As Short
+    Public Declare Function GetWindow Lib "user32" (ByVal hwnd As Integer, ByVal wCmd As Short) As Integer
     Public Declare Function GetWindowText Lib "user32" Alias "GetWindowTextA" (ByVal hwnd As Integer, ByVal lpString As String, ByVal cch As Integer) As Integer
     Public Declare Function GetWindowTextLength Lib "user32" Alias "GetWindowTextLengthA" (ByVal hwnd As Integer) As Integer
     Public ComCLS As New ClassesMisterChefNet.ClasseFuncoesGerais
@@ -229,7 +229,11 @@ Module Funcoes_ADM
 VOLTA:
         Try
             If System.IO.File.Exists(Caminho & ArquivoTMP) = True Then
-                System.IO.File.Delete(Caminho & ArquivoTMP)
+                If System.IO.File.Exists(Caminho & Arquivo) = True Then
+                    System.IO.File.Delete(Caminho & ArquivoTMP)
+                Else
+                    Rename(Caminho & ArquivoTMP, Caminho & Arquivo)
+                End If
             End If
             Rename(Caminho & Arquivo, Caminho & ArquivoTMP)
             Rename(Caminho & ArquivoTMP, Caminho & Arquivo)
@@ -452,6 +456,8 @@ VOLTA:
             End If
             ProdutoInsert = True
         Catch ex As Exception
+            MensagemErro = ex.Message
+            Call ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Function
 
