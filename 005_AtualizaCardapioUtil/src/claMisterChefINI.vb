@@ -39,7 +39,7 @@ Public Class claMisterChefINI
             ' same file. The check here only decides whether misterConfig runs at all, and
             ' misterConfig repeats the check itself.
             If File.Exists("C:\Ms\MisterChefNet\Misterchefnet.ini") = False Then
-                misterConfig()
+                CriaMisterConfig = misterConfig()
             End If
 
         Catch ex As Exception
@@ -659,7 +659,7 @@ Public Class claMisterChefINI
                 ConfigFile.Gravar("IMPRESSORA CODIGO BARRAS", "Modelo", "ARGOX", Arquivo)
                 ConfigFile.Gravar("IMPRESSORA CODIGO BARRAS", "Checar Porta", "1", Arquivo)
                 ConfigFile.Gravar("IMPRESSORA CODIGO BARRAS", "Tentativas", "3", Arquivo)
-                ConfigFile.Gravar("IMPRESSORA CODIGO BARRAS ", "Destaque", "1", Arquivo)
+                ConfigFile.Gravar("IMPRESSORA CODIGO BARRAS", "Destaque", "1", Arquivo)
                 ConfigFile.Gravar("IMPRESSORA CODIGO BARRAS", "Corte", "0", Arquivo)
                 ConfigFile.Gravar("IMPRESSORA CODIGO BARRAS", "Auxiliar", "0", Arquivo)
                 ConfigFile.Gravar("IMPRESSORA CODIGO BARRAS", "MaquinaAux", "Servidor", Arquivo)
@@ -781,7 +781,7 @@ Public Class claMisterChefINI
             ' the text would stay in memory and the file would stay open. The next read of the
             ' same path in Carrega_Arquivo_Valido, or the next write by ConfigFile.Gravar, would
             ' then see stale content or fail to open the file.
-            Txt_DArquivo.Close()
+            If Txt_DArquivo IsNot Nothing Then Txt_DArquivo.Close()
         End Try
 
         Return retorno
