@@ -88,7 +88,7 @@ Public Class ClassesInternet
 
         Private Declare Function InternetGetLastResponseInfo Lib "wininet.dll" Alias "InternetGetLastResponseInfoA" (ByRef lpdwError As Integer, ByVal lpszBuffer As String, ByRef lpdwBufferLength As Integer) As Boolean
 
-        Private Declare Function InternetFindNextFile Lib "wininet.dll" Alias "InternetFindNextFileA" (ByVal hFind As Long, ByVal lpvFindData As WIN32_FIND_DATA) As Long
+        Private Declare Function InternetFindNextFile Lib "wininet.dll" Alias "InternetFindNextFileA" (ByVal hFind As Integer, ByRef lpvFindData As WIN32_FIND_DATA) As Integer
 
         ' For listing directory contents
         Private Declare Function FtpFindFirstFile Lib "wininet.dll" Alias "FtpFindFirstFileA" (ByVal hFtpSession As Integer, ByVal lpszSearchFile As String, ByRef lpFindFileData As WIN32_FIND_DATA, ByVal dwFlags As Integer, ByVal dwContent As Integer) As Integer
@@ -166,6 +166,7 @@ Public Class ClassesInternet
             ' A zero handle means the connection or login failed.
             If hFtpSession = 0 Then
                 UploadArquivoFTP = False
+                InternetCloseHandle(hInternet)
                 Exit Function
             Else
 
@@ -178,6 +179,7 @@ Public Class ClassesInternet
             ' becomes "", so the paths below start from the login directory.
             FtpGetCurrentDirectory(hFtpSession, sCurrDir, Len(sCurrDir))
             sCurrDir = SeparaNomeDiretorio(sCurrDir)
+            If sCurrDir.Length > 0 AndAlso Not sCurrDir.EndsWith("/") Then sCurrDir = sCurrDir & "/"
 
             If FtpSetCurrentDirectory(hFtpSession, sCurrDir & "database/" & Diretorio) = False Then
                 ConX = 1
@@ -319,6 +321,7 @@ Public Class ClassesInternet
 
             If hFtpSession = 0 Then
                 SiteDownloadGenerico = False
+                InternetCloseHandle(hInternet)
                 Exit Function
             Else
 
@@ -355,6 +358,7 @@ Public Class ClassesInternet
             End If
 
             varString = Ponteiro.cFileName
+            InternetCloseHandle(hFindFile)
 
             ' The server-supplied name is checked before it becomes part of a local path. A name
             ' holding "\" or "/" is rejected, so the written file stays inside Destino.
@@ -429,6 +433,7 @@ Public Class ClassesInternet
 
             If hFtpSession = 0 Then
                 Lista_Arquivos_Site = False
+                InternetCloseHandle(hInternet)
                 Exit Function
             Else
 
@@ -473,12 +478,12 @@ Public Class ClassesInternet
     ''' directory.
     ''' </summary>
     Function EnumFiles(ByVal hConnection As Long) As Boolean
+        Dim hFindFile As Integer
         Try
 
 
             Dim WFD As WIN32_FIND_DATA
             Dim ret As Integer
-            Dim hFindFile As Integer
             Dim X
             Dim ContaArquivo
 
@@ -508,7 +513,7 @@ Public Class ClassesInternet
                     ' Zero means there are no more matching files.
                     If ret = 0 Then Exit Do
                     ' Keeps only the text before the first NUL of the fixed-length name buffer.
-                    Lista_Site(ContaArquivo).arquivo = Left(WFD.cFileName, InStr(1, WFD.cFileName, Chr(0)) - 1)
+                    Lista_Site(ContaArquivo).arquivo = Split(WFD.cFileName, Chr(0))(0)
                 Loop
                 ' WinInet allows only one active find per FTP session, so this handle is closed
                 ' before the session handle.
@@ -517,6 +522,8 @@ Public Class ClassesInternet
             End If
 
         Catch ex As Exception
+            If hFindFile <> 0 Then InternetCloseHandle(hFindFile)
+            EnumFiles = False
             MsgBox(ex.Message)
         End Try
     End Function
