@@ -104,6 +104,7 @@ Public Class Form1
     Public Function GetIPaddress(ByVal strHost As String) As String
         Dim tc As Object = New _
             Net.Sockets.TcpClient()
+        CType(tc, Net.Sockets.TcpClient).Close()
         Dim ipHostEntry As Net.IPHostEntry =
         Net.Dns.GetHostByName(strHost)
         GetIPaddress = ipHostEntry.AddressList(0).ToString()
