@@ -568,6 +568,7 @@ Module Gerenciador_Impressao
 
                 ' Lê a linha do comando
                 Linha = Le_Linha(Texto_Arquivo.Text, sizes)
+                If Linha = "999" Then Exit Do
 
                 'Caso o codigo da linha seja #997# entra nesta codição
                 If Mid(Linha, 1, 3) = "997" Then
@@ -615,6 +616,7 @@ Module Gerenciador_Impressao
                     Mensagem = Verifica_Status_Porta(Ferramenta, Porta, lblModelo.Text)
                     If Mensagem <> "" Then
                         Imprime_Arquivo = False
+                        Ferramenta.Close()
                         BarraProgresso.Visible = False
                         Exit Function
                     End If
@@ -691,7 +693,7 @@ Module Gerenciador_Impressao
                 TextoApos = ""
                 For histlines = histlines To 1000
                     TextoApos = sr.ReadLine()
-                    If TextoApos = "" Then
+                    If TextoApos Is Nothing Then
                         Exit For
                     Else
                         If Left(TextoApos, 3) = "999" Then
@@ -740,6 +742,7 @@ Module Gerenciador_Impressao
             'Verifica se termina com 999
             If Left(Microsoft.VisualBasic.Right(Endstr, 5), 3) <> "999" Then
                 Verifica_Arquivo_Valido = False
+                objReader.Close()
                 Exit Function
             End If
             objReader.Close()
@@ -762,6 +765,7 @@ Module Gerenciador_Impressao
             'Verifica se termina com 999
             If Left(Microsoft.VisualBasic.Right(Le_Arquivo_Texto, 5), 3) <> "999" Then
                 Le_Arquivo_Texto = ""
+                objReader.Close()
                 Exit Function
             End If
             objReader.Close()
@@ -875,6 +879,7 @@ Module Gerenciador_Impressao
     ''' Indice is applied only when the bound list has items, and it must be within range.
     ''' </summary>
     Public Function PreencheCombo(ByVal Controle As Object, ByVal Indice As Integer, ByVal Lista As ArrayList)
+        Controle.DataSource = Nothing
         Controle.Items.Clear()
         Controle.DataSource = Lista
         If Controle.Items.Count > 0 Then Controle.SelectedIndex = Indice
