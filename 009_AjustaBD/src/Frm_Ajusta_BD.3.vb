@@ -13,6 +13,8 @@ Imports System.IO
 Partial Public Class Frm_Ajusta_BD
     Inherits System.Windows.Forms.Form
 
+    Private Declare Function DeleteObject Lib "gdi32" (ByVal hObject As IntPtr) As Boolean
+
     Private Sub Frm_Ajusta_BD_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         frmLoad()
     End Sub
@@ -27,6 +29,7 @@ Partial Public Class Frm_Ajusta_BD
             Dim Corrigido As IntPtr = objRegion
 
             Me.Region = System.Drawing.Region.FromHrgn(Corrigido)
+            DeleteObject(Corrigido)
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
 
             Dim CorrigeLabel As IntPtr = New IntPtr(CreateRoundRectRgn(0, 0, lblFundo.Width, lblFundo.Height, 20, 20))
@@ -34,6 +37,7 @@ Partial Public Class Frm_Ajusta_BD
             Dim Corrigido2 As IntPtr = CorrigeLabel
 
             lblFundo.Region = System.Drawing.Region.FromHrgn(Corrigido2)
+            DeleteObject(Corrigido2)
             lblFundo.BorderStyle = Windows.Forms.BorderStyle.None
 
             CopiaBaseOriginal()
@@ -378,6 +382,8 @@ Fim:
 
             Next
 
+            ret = True
+
 Fim:
         Catch ex As Exception
             ComCls.cErro.GravaLogErro(ex, Me)
@@ -463,6 +469,8 @@ Fim:
                     Next
                 End If
             Next
+
+            ret = True
 
 Fim:
         Catch ex As Exception
