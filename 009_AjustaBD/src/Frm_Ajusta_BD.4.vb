@@ -19,7 +19,7 @@ Partial Public Class Frm_Ajusta_BD
             sql = sql & "[" & gdvOriginal_C.GetRowCellDisplayText(row, "COLUMN_NAME") & "] [" & gdvOriginal_C.GetRowCellDisplayText(row, "DATA_TYPE") & "] "
             portype = UCase(gdvOriginal_C.GetRowCellDisplayText(row, "DATA_TYPE"))
             If portype = "NVARCHAR" Or portype = "CHAR" Or portype = "VARCHAR" Then
-                sql = sql & "(" & gdvOriginal_C.GetRowCellDisplayText(row, "CHARACTER_MAXIMUM_LENGTH") & ")"
+                sql = sql & "(" & IIf(gdvOriginal_C.GetRowCellDisplayText(row, "CHARACTER_MAXIMUM_LENGTH") = "-1", "max", gdvOriginal_C.GetRowCellDisplayText(row, "CHARACTER_MAXIMUM_LENGTH")) & ")"
             ElseIf portype = "BIGINT" Or portype = "INT" Or portype = "NUMERIC" Then
                 il = fieldIdentity(tb)
                 If Not UCase(il) = "" And UCase(gdvOriginal_C.GetRowCellDisplayText(row, "COLUMN_NAME")) = UCase(il) Then
@@ -155,9 +155,14 @@ Partial Public Class Frm_Ajusta_BD
                 insertValue = insertValue & "[" & gdvOriginal_C.GetRowCellDisplayText(i, "COLUMN_NAME") & "] "
                 insertValue = insertValue & "[" & gdvOriginal_C.GetRowCellDisplayText(i, "DATA_TYPE") & "] "
                 Select Case UCase(gdvOriginal_C.GetRowCellDisplayText(i, "DATA_TYPE"))
-                    Case "NVARCHAR", "CHAR", "VARCHAR"
-                        insertValue = insertValue & "(" & gdvOriginal_C.GetRowCellDisplayText(i, "CHARACTER_MAXIMUM_LENGTH") & ")"
+                    Case "NVARCHAR", "CHAR", "VARCHAR", "NCHAR"
+                        insertValue = insertValue & "(" & IIf(gdvOriginal_C.GetRowCellDisplayText(i, "CHARACTER_MAXIMUM_LENGTH") = "-1", "max", gdvOriginal_C.GetRowCellDisplayText(i, "CHARACTER_MAXIMUM_LENGTH")) & ")"
+                    Case "DECIMAL"
+                        insertValue = insertValue & "(" & gdvOriginal_C.GetRowCellDisplayText(i, "NUMERIC_PRECISION") & ", " & gdvOriginal_C.GetRowCellDisplayText(i, "NUMERIC_SCALE") & ")"
                     Case "BIGINT", "INT", "NUMERIC"
+                        If UCase(gdvOriginal_C.GetRowCellDisplayText(i, "DATA_TYPE")) = "NUMERIC" Then
+                            insertValue = insertValue & "(" & gdvOriginal_C.GetRowCellDisplayText(i, "NUMERIC_PRECISION") & ", " & gdvOriginal_C.GetRowCellDisplayText(i, "NUMERIC_SCALE") & ")"
+                        End If
                         pkeyN = fieldIdentity(gdvOriginal.GetRowCellDisplayText(row, "TABLE_NAME"))
                         If Not UCase(pkeyN) = "" And UCase(gdvOriginal_C.GetRowCellDisplayText(i, "COLUMN_NAME")) = UCase(pkeyN) Then
                             insertValue = insertValue & " IDENTITY (1, 1) "
