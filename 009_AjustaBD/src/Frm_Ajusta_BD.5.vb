@@ -37,7 +37,7 @@ Partial Public Class Frm_Ajusta_BD
             For k = 0 To GridView9.RowCount - 1
 
                 ' Maps the row index to 0–100; for example, row 5 of 11 gives 5 / 10 * 100 = 50.
-                pbStatus.Position = (k / (GridView9.RowCount - 1)) * 100
+                pbStatus.Position = If(GridView9.RowCount > 1, (k / (GridView9.RowCount - 1)) * 100, 100)
                 gbxStatus.Text = "Checando stored procedures [" & GridView9.GetRowCellDisplayText(k, "name") & "] [" & k + 1 & " de " & GridView9.RowCount & "] ..."
                 frmEvent()
 
@@ -119,19 +119,23 @@ Partial Public Class Frm_Ajusta_BD
                     frmEvent()
                     Dim cnTrans As SqlConnection
                     cnTrans = New SqlConnection(ogConexao)
-                    cnTrans.Open()
-                    sSqlDB = "DELETE FROM [" & Replace(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "]", "]]") & "]"
-                    GravaLog(sSqlDB, True, False)
-                    ' Reset per table so the logged time, including the error entry in the Catch,
-                    ' covers only the current delete.
-                    Aux = Now()
-                    Dim cmd As SqlCommand = New SqlCommand(sSqlDB, cnTrans)
+                    Try
+                        cnTrans.Open()
+                        sSqlDB = "DELETE FROM [" & Replace(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "]", "]]") & "]"
+                        GravaLog(sSqlDB, True, False)
+                        ' Reset per table so the logged time, including the error entry in the Catch,
+                        ' covers only the current delete.
+                        Aux = Now()
+                        Using cmd As SqlCommand = New SqlCommand(sSqlDB, cnTrans)
 
-                    ' Zero removes the time limit, so deleting a large table is not cut off.
-                    cmd.CommandTimeout = 0
-                    cmd.ExecuteNonQuery()
-                    GravaLog("Tempo:" & DateTime.Now.Subtract(Aux).ToString & ";OK", False, True)
-                    cnTrans.Close()
+                            ' Zero removes the time limit, so deleting a large table is not cut off.
+                            cmd.CommandTimeout = 0
+                            cmd.ExecuteNonQuery()
+                        End Using
+                        GravaLog("Tempo:" & DateTime.Now.Subtract(Aux).ToString & ";OK", False, True)
+                    Finally
+                        cnTrans.Close()
+                    End Try
                 End If
             Next
 
@@ -152,6 +156,8 @@ Partial Public Class Frm_Ajusta_BD
             baseCompact(ogConexao, 2, 20)
             pbStatus.Position = 100
             frmEvent()
+
+            limpaCompactaOriginal = True
 
         Catch ex As Exception
             GravaLog("Tempo:" & DateTime.Now.Subtract(Aux).ToString & ";ERRO", False, True)
