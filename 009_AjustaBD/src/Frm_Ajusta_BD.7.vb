@@ -73,7 +73,7 @@ Partial Public Class Frm_Ajusta_BD
                 scn.Close()
             End If
 
-            resp = False
+            resp = True
         Catch ex As Exception
 
             GravaLog("Tempo:" & DateTime.Now.Subtract(daini).ToString & ";ERRO")
@@ -122,11 +122,13 @@ Partial Public Class Frm_Ajusta_BD
 
         Dim daini As Date
         Dim resp As Boolean = False
+        Dim scn As SqlConnection = Nothing
+        Dim reader As SqlDataReader = Nothing
         Try
             Dim StringConnection As String
             StringConnection = Conexao
 
-            Dim scn As New SqlConnection(StringConnection)
+            scn = New SqlConnection(StringConnection)
             Dim strsql As String = "SELECT "
             strsql &= "C.[Data Caixa], C.Loja, C.[Nº Caixa], C.[Período], C.[Nº Fechamento], "
             strsql &= "(SELECT SUM([Valor Total]) "
@@ -160,7 +162,7 @@ Partial Public Class Frm_Ajusta_BD
 
             GravaLog(strsql, True)
             daini = Now
-            Dim reader As SqlDataReader = cmd.ExecuteReader()
+            reader = cmd.ExecuteReader()
 
             GravaLog("Tempo:" & DateTime.Now.Subtract(daini).ToString & ";OK")
 
@@ -212,6 +214,9 @@ Partial Public Class Frm_Ajusta_BD
             GravaLog("Tempo:" & DateTime.Now.Subtract(daini).ToString & ";ERRO")
             ComCls.cErro.GravaLogErro(ex, Me)
 
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            If scn IsNot Nothing Then scn.Close()
         End Try
         Return resp
     End Function
@@ -365,13 +370,15 @@ Partial Public Class Frm_Ajusta_BD
 
         Dim resp As Boolean = False
         Dim dataini As DateTime
+        Dim FilePhysc As FileStream = Nothing
+        Dim BytesHTM As BinaryReader = Nothing
+        Dim conn2 As SqlConnection = Nothing
         Try
-            Dim FilePhysc As FileStream
 
             FilePhysc = New FileStream(CaminhoImagem, FileMode.Open, FileAccess.Read, FileShare.Read)
-            Dim BytesHTM As BinaryReader = New BinaryReader(FilePhysc)
+            BytesHTM = New BinaryReader(FilePhysc)
 
-            Dim conn2 As New SqlConnection(Conexao)
+            conn2 = New SqlConnection(Conexao)
             Dim strsql As String = "Update ImpressorasCodigos set Foto=@Foto Where [Modelo Impressora]=@Modelo"
             Dim Command As New SqlCommand(strsql, conn2)
 
@@ -398,6 +405,10 @@ Partial Public Class Frm_Ajusta_BD
         Catch ex As Exception
             GravaLog("Tempo:" & DateTime.Now.Subtract(dataini).ToString & ";ERRO")
             ComCls.cErro.GravaLogErro(ex, Me)
+        Finally
+            If BytesHTM IsNot Nothing Then BytesHTM.Close()
+            If FilePhysc IsNot Nothing Then FilePhysc.Close()
+            If conn2 IsNot Nothing Then conn2.Close()
         End Try
         Return resp
     End Function
