@@ -135,7 +135,7 @@ Partial Public Class Frm_Ajusta_BD
             End If
 
             ' 11/02/09
-            executeQuery("UPDATE [Recebimentos] SET [Valor Total] = ABS([Valor Total]), [Valor Líquido] = ABS([Valor Total]) WHERE [Tipo Pagamento] = 'SANGRIA DINHEIRO' AND [Valor Total] < 0", False)
+            executeQuery("UPDATE [Recebimentos] SET [Valor Total] = ABS([Valor Total]), [Valor Líquido] = ABS([Valor Líquido]) WHERE [Tipo Pagamento] = 'SANGRIA DINHEIRO' AND [Valor Total] < 0", False)
 
             ' 21/08/09 - Controle pontos
             executeQuery("UPDATE [Clientes] SET [Pontos Acumulados] = Pontos WHERE [Pontos Acumulados] < Pontos", False)
@@ -500,8 +500,8 @@ Partial Public Class Frm_Ajusta_BD
             End If
 
             ' Example: a column of 255 reports 255 and is rebuilt; one of 500 is skipped. An
-            ' nvarchar(max) column reports -1, which also passes this test.
-            If ComCls.C_dblCampo(ComCls.Retorno1) < 500 Then
+            ' nvarchar(max) column reports -1 and is skipped as well.
+            If ComCls.C_dblCampo(ComCls.Retorno1) < 500 AndAlso ComCls.C_dblCampo(ComCls.Retorno1) <> -1 Then
                 Sql = "BEGIN TRANSACTION" & vbCrLf
                 Sql = Sql & "SET QUOTED_IDENTIFIER ON" & vbCrLf
                 Sql = Sql & "SET TRANSACTION ISOLATION LEVEL SERIALIZABLE" & vbCrLf
