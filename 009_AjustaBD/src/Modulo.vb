@@ -91,6 +91,7 @@ Module Modulo
         Try
             ' The performance file is recreated on every run, so it only ever holds the header
             ' plus this run's rows.
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(CaminhoLog))
             If IO.File.Exists(CaminhoLog) Then IO.File.Delete(CaminhoLog)
             sw = New IO.StreamWriter(CaminhoLog, True)
             sw.WriteLine("Script;TempoTotal;DataHoraInicial;DataHoraFinal")
@@ -280,6 +281,7 @@ Module Modulo
 
         'grupo subgrupo
         tbl = ComCls.GetDataTable(ClassesMisterChefNet.Configuracoes.Config.ConexaoDadosLocal, "sp_helpIndex [Grupo Subgrupo]", True)
+        If tbl Is Nothing Then tbl = New DataTable
         For Each r As DataRow In tbl.Rows
             ' index_keys is sp_helpindex's comma-separated column list. IndexOf is a substring
             ' match, so "Loja" also matches a column such as "Código Loja".
@@ -302,6 +304,7 @@ Module Modulo
 
         'Lojas
         tbl = ComCls.GetDataTable(ClassesMisterChefNet.Configuracoes.Config.ConexaoDadosLocal, "sp_helpIndex [Lojas]", True)
+        If tbl Is Nothing Then tbl = New DataTable
         For Each r As DataRow In tbl.Rows
             If CStr(r("index_name")).StartsWith("PK") = False AndAlso CStr(r("index_keys")).IndexOf("Código Loja") <> -1 Then
                 lComando = "Drop Index [Lojas]." + r("index_name")
@@ -320,6 +323,7 @@ Module Modulo
 
         'Estoque
         tbl = ComCls.GetDataTable(ClassesMisterChefNet.Configuracoes.Config.ConexaoDadosLocal, "sp_helpIndex [Estoque]", True)
+        If tbl Is Nothing Then tbl = New DataTable
         For Each r As DataRow In tbl.Rows
             ' In [Estoque] an index is dropped when it contains either key column, not only when
             ' it contains both.
@@ -357,16 +361,19 @@ Module Modulo
     Function baseCompact(ByVal strCon As String, ByVal indice As Integer, ByVal Tamanho As Integer) As Boolean
         Dim ret As Boolean = False
         Dim DataHoraInicio As DateTime
+        Dim Conexao As SqlConnection = Nothing
+        Dim Con1 As SqlConnection = Nothing
+        Dim rs As SqlDataReader = Nothing
         Try
             Dim Comando As String
-            Dim Conexao As New SqlConnection(strCon)
+            Conexao = New SqlConnection(strCon)
             Comando = "DBCC shrinkfile(" & indice & ",truncateonly)   "
             Dim cmd As New SqlCommand(Comando, Conexao)
             cmd.CommandTimeout = 0
             Conexao.Open()
             GravaLog(Comando, True, False)
             DataHoraInicio = Now
-            Dim rs = cmd.ExecuteReader
+            rs = cmd.ExecuteReader
             GravaLog("Tempo:" & Date.Now.Subtract(DataHoraInicio).ToString & ";OK", False, True)
             If rs.Read Then
                 ' The fifth column of the DBCC SHRINKFILE result is the used page count, in 8 KB
@@ -382,7 +389,7 @@ Module Modulo
             rs.Close()
             Conexao.Close()
 
-            Dim Con1 As New SqlConnection(strCon)
+            Con1 = New SqlConnection(strCon)
             Con1.Open()
             Comando = "DBCC SHRINKfile (" & indice & "," & Tamanho & ") "
             Dim Cmd1 As New SqlCommand(Comando, Con1)
@@ -397,6 +404,10 @@ Module Modulo
         Catch ex As Exception
             GravaLog("Tempo:" & Date.Now.Subtract(DataHoraInicio).ToString & ";ERRO", False, True)
             ComCls.cErro.GravaLogErro(ex, Nothing, "", True)
+        Finally
+            If rs IsNot Nothing Then rs.Close()
+            If Conexao IsNot Nothing Then Conexao.Dispose()
+            If Con1 IsNot Nothing Then Con1.Dispose()
         End Try
         Return ret
     End Function
