@@ -7,7 +7,7 @@ Partial Public Class claScriptVersaoAntigo
 #Region "Fields"
 
     ''' <summary>
-    ''' Reports the first primary key column of table tb, its constraint name and whether it is
+    ''' Reports the primary key columns of table tb, its constraint name and whether it is
     ''' clustered.
     ''' </summary>
     Private Sub fieldPrimaryKeyExist( _
@@ -37,13 +37,16 @@ Partial Public Class claScriptVersaoAntigo
                                            "WHERE TABLE_NAME = '" & Replace(tb, "'", "''") & "' AND " & _
                                            "[COLUMN_NAME] = '" & UCase(dsPKey.Tables(0).Rows(0).Item("Primary Key")) & "' " & _
                                            "ORDER BY COLUMN_NAME", False, False)
-                ' Only the first row is read, so for a composite key just its first column is
-                ' returned.
+                ' Only the first column is checked, and for a composite key all its columns are
+                ' returned as a comma list.
                 If Not IsDBNull(dsPKey.Tables(0).Rows(0).Item("Primary Key")) Then
                     If ds.Tables(0).Rows.Count > 0 AndAlso _
                         Not IsDBNull(ds.Tables(0).Rows(0).Item("COLUMN_NAME")) Then
                         If UCase(ds.Tables(0).Rows(0).Item("COLUMN_NAME")) = UCase(dsPKey.Tables(0).Rows(0).Item("Primary Key")) Then
                             key = dsPKey.Tables(0).Rows(0).Item("Primary Key")
+                            For i As Integer = 1 To dsPKey.Tables(0).Rows.Count - 1
+                                key = key & ", " & dsPKey.Tables(0).Rows(i).Item("Primary Key")
+                            Next
                             name = dsPKey.Tables(0).Rows(0).Item("CONSTRAINT NAME")
                             ' A value of 1 from CnstIsClustKey means clustered; PKeyFieldsMake
                             ' turns this into CLUSTERED or NONCLUSTERED.
@@ -140,7 +143,7 @@ Partial Public Class claScriptVersaoAntigo
             tblID = ""
         Finally
             Try
-                myReader.Close()
+                If myReader IsNot Nothing Then myReader.Close()
                 myClientuComm.Dispose()
                 myClientuConn.Dispose()
                 myClientuConn.Close()
@@ -225,7 +228,7 @@ Partial Public Class claScriptVersaoAntigo
                 If (UCase(identity) <> "" And _
                      UCase(gdvOriginal_C.GetRowCellDisplayText(row, "COLUMN_NAME")) = UCase(identity)) Or _
                      (UCase(pk) <> "" And _
-                      InStr(UCase(pk), UCase(gdvOriginal_C.GetRowCellDisplayText(row, "COLUMN_NAME"))) > 0) Then
+                      UCase(pk) = UCase(gdvOriginal_C.GetRowCellDisplayText(row, "COLUMN_NAME"))) Then
                     If Not default_ And Not identity_ Then
                         Select Case UCase(gdvOriginal_C.GetRowCellDisplayText(row, "DATA_TYPE"))
                             Case "NVARCHAR", "CHAR", "VARCHAR", "TEXT"
@@ -300,7 +303,7 @@ Partial Public Class claScriptVersaoAntigo
                     End If
                 End If
                 sPart = IIf(clutered, "CLUSTERED", "NONCLUSTERED")
-                ' pk holds a single column name, so the recreated key always has one column. For
+                ' pk holds the key's column list, so a composite key keeps all its columns. For
                 ' example, pk "Codigo", pk_name "PK_Produto" and clustered True give "ALTER TABLE
                 ' [tb] ADD CONSTRAINT [PK_Produto] PRIMARY KEY CLUSTERED (Codigo)  ON [PRIMARY] ".
                 sqlScript = "ALTER TABLE [" & TB & "] ADD CONSTRAINT [" & pk_name & "] PRIMARY KEY " & sPart & " (" & pk & ") " & _
