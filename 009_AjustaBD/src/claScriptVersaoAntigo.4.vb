@@ -45,8 +45,11 @@ Partial Public Class claScriptVersaoAntigo
                 Cad_Statement = Cad_Statement & "[" & gdvOriginal_C.GetRowCellDisplayText(x, "DATA_TYPE") & "] "
 
 
-                ' Only character types get a length, for example "[Nome] [varchar] (50)" for
+                ' Character types get a length, for example "[Nome] [varchar] (50)" for
                 ' CHARACTER_MAXIMUM_LENGTH 50. The display text is inserted as it stands.
+                If UCase(gdvOriginal_C.GetRowCellDisplayText(x, "DATA_TYPE")) = "NUMERIC" Or UCase(gdvOriginal_C.GetRowCellDisplayText(x, "DATA_TYPE")) = "DECIMAL" Then
+                    Cad_Statement = Cad_Statement + "(" + gdvOriginal_C.GetRowCellDisplayText(x, "NUMERIC_PRECISION") + ", " + gdvOriginal_C.GetRowCellDisplayText(x, "NUMERIC_SCALE") + ")"
+                End If
                 Select Case UCase(gdvOriginal_C.GetRowCellDisplayText(x, "DATA_TYPE"))
                     Case "NVARCHAR", "CHAR", "VARCHAR"
                         '-- TAMANHO
@@ -256,7 +259,7 @@ Partial Public Class claScriptVersaoAntigo
 
             For x = 0 To GridView9.RowCount - 1
                 ' The bar is set as a percentage of the last row index.
-                pbStatus.Value = (x / (GridView9.RowCount - 1)) * 100
+                pbStatus.Value = IIf(GridView9.RowCount > 1, (x / (GridView9.RowCount - 1)) * 100, 100)
                 gbxStatus.Text = "Checando stored procedures [" & GridView9.GetRowCellDisplayText(x, "name") _
                 & "] [" & x + 1 & " de " & GridView9.RowCount & "] ..."
                 frmEvent()
@@ -307,7 +310,7 @@ Partial Public Class claScriptVersaoAntigo
                 For i = 0 To gdvOriginal.RowCount - 1
                     ' Progress is the row index over the last index, for example row 5 of 11 rows
                     ' gives 50.
-                    pbStatus.Value = (i / (gdvOriginal.RowCount - 1)) * 100
+                    pbStatus.Value = IIf(gdvOriginal.RowCount > 1, (i / (gdvOriginal.RowCount - 1)) * 100, 100)
                     frmEvent()
                     If (InStr(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "Config") = 0 _
                     And InStr(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "Funcion") = 0 _
@@ -323,9 +326,9 @@ Partial Public Class claScriptVersaoAntigo
                     And InStr(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "IBGE") = 0 _
                     And InStr(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "Mega_b") = 0 _
                     And InStr(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "TSNCLJA0") = 0 _
-                    And InStr(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "NFe") _
-                    And InStr(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "CST COFINS") _
-                    And InStr(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "CST PIS") _
+                    And InStr(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "NFe") = 0 _
+                    And InStr(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "CST COFINS") = 0 _
+                    And InStr(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "CST PIS") = 0 _
                     And InStr(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "Vigencia_Campos_SPED") = 0) Then
 
                         gbxStatus.Text = "Deletando tabela [" & gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME") & "]"
@@ -334,6 +337,7 @@ Partial Public Class claScriptVersaoAntigo
                         ' Each DELETE runs on its own connection with no timeout, so large tables
                         ' are not cut off.
                         cn = New SqlClient.SqlConnection(ogConexao)
+                        Try
                         cn.Open()
                         ' A "]" in the name is doubled so it stays one identifier: "A]B" becomes
                         ' [A]]B].
@@ -346,7 +350,10 @@ Partial Public Class claScriptVersaoAntigo
 
                         GravaLog("Tempo:" & DateTime.Now.Subtract(TIni).ToString & ";OK", False, True)
 
-                        cn.Close()
+                        Finally
+                            cn.Close()
+                            If cm IsNot Nothing Then cm.Dispose()
+                        End Try
 
                     End If
                 Next
@@ -365,6 +372,7 @@ Partial Public Class claScriptVersaoAntigo
                 baseCompact(ogConexao, 2, 20)
                 pbStatus.Value = 100
                 frmEvent()
+                Return True
 
             End If
         Catch ex As Exception
