@@ -67,6 +67,7 @@ Namespace ClassesMisterChefNet.BancoDados.Util
                 AtacharSQL = True
 
             Catch ex As Exception
+                If cn IsNot Nothing Then cn.Close()
                 Dim Erro As New claErro
                 ClasseFuncoesGerais.KeyBloqueado(False)
                 If TypeOf ex Is System.Net.WebException Then
@@ -114,6 +115,8 @@ Namespace ClassesMisterChefNet.BancoDados.Util
                     DesatacharSQL2 = False
                     MsgBox(ex.Message, vbCritical, Configuracoes.Config.paf_nome)
                 End If
+            Finally
+                If cn IsNot Nothing Then cn.Close()
             End Try
 
         End Function
@@ -182,6 +185,7 @@ Namespace ClassesMisterChefNet.BancoDados.Util
                 AtacharSQL2 = True
 
             Catch ex As Exception
+                If cn IsNot Nothing Then cn.Close()
                 Dim Erro As New claErro
                 ClasseFuncoesGerais.KeyBloqueado(False)
                 If TypeOf ex Is System.Net.WebException Then
@@ -302,6 +306,7 @@ Namespace ClassesMisterChefNet.BancoDados.Util
                 QueryExecuteBD = True
 
             Catch ex As Exception
+                If cn IsNot Nothing Then cn.Close()
                 Dim Erro As New claErro
 
                 ' dt is set only on the local path, just before the command runs. A failure before
