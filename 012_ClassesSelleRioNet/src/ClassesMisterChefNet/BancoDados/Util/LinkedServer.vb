@@ -153,8 +153,7 @@ Public Class LinkedServer
 
         Dim cn As SqlConnection
         Dim cn1 As SqlConnection
-        ' Retorno is never set to False, so a failed drop is only logged and the caller still gets
-        ' True.
+        ' A failed drop is logged and the caller gets False.
         Dim Retorno As Boolean = True
         Dim tempo As Date
 
@@ -199,6 +198,7 @@ Public Class LinkedServer
             ClasseFuncoesGerais.GravaLog("Tempo:" & Now.Subtract(tempo).ToString & ";ERRO;ACCESS", False, True)
             Dim err As New claErro
             err.GravaLogErro(ex, Nothing, "", False)
+            Retorno = False
         Finally
             Try
                 cn.Close()
