@@ -81,9 +81,8 @@ Namespace ClassesMisterChefNet
                         End If
                     Case "C:\MS\MISTERCHEFNET\TERMINAIS.INI"
                         If Config.LeDadoArquivoIni("IMPRESSORA " & PontoDeImpressao & " TERMINAL " & Terminal, "Logotipo", 0, ArqIni) = "1" Then
-                            ' Logotipo is read from the per-terminal section, but Modelo is read
-                            ' from the plain "IMPRESSORA " section without the terminal suffix.
-                            ProcuraCampoBD1("Logotipo", Config.ConexaoDados, "ImpressoraCaracteres " & Util.Conversoes.Converters.Formata_Texto_Dados(Config.LeDadoArquivoIni("IMPRESSORA " & PontoDeImpressao, "Modelo", "MECAF 402", ArqIni)), False, True)
+                            ' Logotipo and Modelo are both read from the per-terminal section.
+                            ProcuraCampoBD1("Logotipo", Config.ConexaoDados, "ImpressoraCaracteres " & Util.Conversoes.Converters.Formata_Texto_Dados(Config.LeDadoArquivoIni("IMPRESSORA " & PontoDeImpressao & " TERMINAL " & Terminal, "Modelo", "MECAF 402", ArqIni)), False, True)
                             If Retorno1 <> "" Then
                                 ValidaLogotipoArquivoImpressao = Retorno1 & vbNewLine
                             End If
