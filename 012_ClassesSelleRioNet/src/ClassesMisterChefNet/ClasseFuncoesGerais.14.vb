@@ -450,7 +450,7 @@ Partial Public Class ClasseFuncoesGerais
                     Dim conn As New SqlClient.SqlConnection(strconn)
                     Dim cmd As New SqlClient.SqlCommand(Consulta, conn)
                     conn.Open()
-                    Return cmd.ExecuteReader
+                    Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
                 End If
             End If
 
@@ -467,12 +467,13 @@ Partial Public Class ClasseFuncoesGerais
 
         Dim TempoInicio As DateTime
         CalculaSomaAccess = 0
+        Dim ConnR As System.Data.OleDb.OleDbConnection = Nothing
+        Dim Rec As System.Data.OleDb.OleDbDataReader = Nothing
 
         Try
 
-            Dim ConnR As New System.Data.OleDb.OleDbConnection(StringConnR)
+            ConnR = New System.Data.OleDb.OleDbConnection(StringConnR)
             Dim CmdR As New System.Data.OleDb.OleDbCommand(Comando, ConnR)
-            Dim Rec As System.Data.OleDb.OleDbDataReader
 
             If ConnR.State = ConnectionState.Closed Then ConnR.Open()
 
@@ -507,6 +508,9 @@ Partial Public Class ClasseFuncoesGerais
             Else
                 Throw Ex
             End If
+        Finally
+            If Rec IsNot Nothing Then Rec.Close()
+            If ConnR IsNot Nothing Then ConnR.Close()
         End Try
 
     End Function
@@ -514,6 +518,8 @@ Partial Public Class ClasseFuncoesGerais
     Public Function CalculaSoma(ByVal Selecao As String, ByVal Conexao As String, ByVal TemWEB As Boolean) As Double
 
         CalculaSoma = 0
+        Dim ConnRemoto As SqlClient.SqlConnection = Nothing
+        Dim rec As SqlClient.SqlDataReader = Nothing
 
         Try
             If TemWEB Then
@@ -533,8 +539,7 @@ Partial Public Class ClasseFuncoesGerais
                 End If
             Else
                 Dim cmd As SqlClient.SqlCommand
-                Dim ConnRemoto As New SqlClient.SqlConnection(Conexao)
-                Dim rec As SqlClient.SqlDataReader
+                ConnRemoto = New SqlClient.SqlConnection(Conexao)
                 cmd = New SqlClient.SqlCommand(Selecao, ConnRemoto)
                 ConnRemoto.Open()
                 rec = cmd.ExecuteReader
@@ -554,6 +559,9 @@ Partial Public Class ClasseFuncoesGerais
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
 
+        Finally
+            If rec IsNot Nothing Then rec.Close()
+            If ConnRemoto IsNot Nothing Then ConnRemoto.Close()
         End Try
 
     End Function
@@ -561,6 +569,8 @@ Partial Public Class ClasseFuncoesGerais
     Public Function RetornaNumeroRegistros(ByVal Selecao As String, ByVal Conexao As String, ByVal TemWEB As Boolean) As Double
 
         RetornaNumeroRegistros = 0
+        Dim ConnRemoto As SqlClient.SqlConnection = Nothing
+        Dim rec As SqlClient.SqlDataReader = Nothing
 
         Try
             If TemWEB Then
@@ -574,14 +584,13 @@ Partial Public Class ClasseFuncoesGerais
                     Exit Function
                 Else
                     If Not IsDBNull(DS.Tables(0).Rows(0).Item(0)) Then
-                        RetornaNumeroRegistros = CDbl(DS.Tables(0).Rows.Count - 1)
+                        RetornaNumeroRegistros = CDbl(DS.Tables(0).Rows.Count)
                         Exit Function
                     End If
                 End If
             Else
                 Dim cmd As SqlClient.SqlCommand
-                Dim ConnRemoto As New SqlClient.SqlConnection(Conexao)
-                Dim rec As SqlClient.SqlDataReader
+                ConnRemoto = New SqlClient.SqlConnection(Conexao)
                 cmd = New SqlClient.SqlCommand(Selecao, ConnRemoto)
                 ConnRemoto.Open()
                 rec = cmd.ExecuteReader
@@ -604,6 +613,9 @@ Partial Public Class ClasseFuncoesGerais
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
 
+        Finally
+            If rec IsNot Nothing Then rec.Close()
+            If ConnRemoto IsNot Nothing Then ConnRemoto.Close()
         End Try
 
     End Function
