@@ -1061,7 +1061,7 @@ Partial Public Class ClasseFuncoesGerais
 
                 ' GuidVenda is refreshed from each row that has one. The last-order insert and the
                 ' special items use the latest value.
-                If IsDBNull(RsProd.Tables(0).Rows(i)("GuidVenda")) = True AndAlso RsProd.Tables(0).Rows(i)("GuidVenda").ToString = "" Then
+                If IsDBNull(RsProd.Tables(0).Rows(i)("GuidVenda")) = True OrElse RsProd.Tables(0).Rows(i)("GuidVenda").ToString = "" Then
                     consultaCupom = consultaCupom & "," & crtTextoNullo(Nothing)
                 Else
                     consultaCupom = consultaCupom & "," & crtTexto(RsProd.Tables(0).Rows(i)("GuidVenda").ToString)
