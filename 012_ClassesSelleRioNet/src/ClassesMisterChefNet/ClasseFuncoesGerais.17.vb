@@ -110,7 +110,7 @@ Finalizar:
                         RetornaTrue = False
                         GoTo FINALIZARFUNC
                     Else
-                        RetornaTrue = False
+                        RetornaTrue = True
                         GoTo FINALIZARFUNC
                     End If
 
