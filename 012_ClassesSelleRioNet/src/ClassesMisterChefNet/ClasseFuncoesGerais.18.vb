@@ -768,7 +768,12 @@ Partial Public Class ClasseFuncoesGerais
                     CaixaTexto = CaixaTexto & "    [Nº Cupom], "
                     CaixaTexto = CaixaTexto & "    [Nº Caixa], "
                     CaixaTexto = CaixaTexto & "    [Tipo Pagamento], "
-                    CaixaTexto = CaixaTexto & "    [Gravar em Moviment]"
+                    CaixaTexto = CaixaTexto & "    [Gravar em Moviment] "
+                    CaixaTexto = CaixaTexto & "ORDER BY "
+                    CaixaTexto = CaixaTexto & "    [Nº Cupom], "
+                    CaixaTexto = CaixaTexto & "    [Nº Caixa], "
+                    CaixaTexto = CaixaTexto & "    [Gravar em Moviment], "
+                    CaixaTexto = CaixaTexto & "    [Tipo Pagamento]"
 
                 End If
 
