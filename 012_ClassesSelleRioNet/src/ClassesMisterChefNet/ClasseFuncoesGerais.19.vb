@@ -102,13 +102,13 @@ Partial Public Class ClasseFuncoesGerais
                     strComando = "SELECT ISNULL((SELECT SUM([Número Pessoas]) FROM [Caixa Local] WHERE [Crédito Pendura] = 0), 0) 'Pessoas', "
                     ' Average ticket is the quantity times price of non-composite products divided
                     ' by the people count. Example: 300 over 12 people gives 25. With no Caixa
-                    ' Local rows the sum is NULL and ISNULL returns 0.
-                    strComando = strComando & "ISNULL(SUM(R.Quantidade * R.[Preço]) / (SELECT SUM([Número Pessoas]) FROM [Caixa Local] WHERE [Crédito Pendura] = 0), 0) 'Valor TM' "
+                    ' Local rows, or a zero people count, the division is NULL and ISNULL returns 0.
+                    strComando = strComando & "ISNULL(SUM(R.Quantidade * R.[Preço]) / NULLIF((SELECT SUM([Número Pessoas]) FROM [Caixa Local] WHERE [Crédito Pendura] = 0), 0), 0) 'Valor TM' "
                     strComando = strComando & "FROM [Produto Local] R "
                     strComando = strComando & "WHERE R.[Composição] = 0"
                 Else
                     strComando = "SELECT ISNULL((SELECT SUM([Número Pessoas]) FROM [Caixa Local] WHERE Setor = '" & SetorC & "'), 0) 'Pessoas', "
-                    strComando = strComando & "ISNULL(SUM(R.Quantidade * R.[Preço]) / (SELECT SUM([Número Pessoas]) FROM [Caixa Local] WHERE Setor = '" & SetorC & "'), 0) 'Valor TM' "
+                    strComando = strComando & "ISNULL(SUM(R.Quantidade * R.[Preço]) / NULLIF((SELECT SUM([Número Pessoas]) FROM [Caixa Local] WHERE Setor = '" & SetorC & "'), 0), 0) 'Valor TM' "
                     strComando = strComando & "FROM [Produto Local] R "
                     strComando = strComando & "WHERE R.Setor = '" & SetorP & "' AND R.[Composição] = 0"
                 End If
@@ -169,6 +169,8 @@ Partial Public Class ClasseFuncoesGerais
 
         EmiteMovimentoAbertoMC = False
 
+        Dim objConexao As SqlConnection = Nothing
+
         ' This is cleared first so text from an earlier slip is not left behind when this one goes
         ' to the spool.
         TextoCaixaECF = ""
@@ -216,7 +218,7 @@ Partial Public Class ClasseFuncoesGerais
             Dim objDataReader As SqlDataReader
 
             'declaro a conexao
-            Dim objConexao As New SqlConnection(StrConn)
+            objConexao = New SqlConnection(StrConn)
 
             'tento definir o comando que ira ser executado
             objComando = New SqlCommand("Execute Imprime_Resumo_Movimento", objConexao)
@@ -338,6 +340,10 @@ erro:
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
 
+        Finally
+
+            If objConexao IsNot Nothing Then objConexao.Dispose()
+
         End Try
 
     End Function
@@ -349,6 +355,8 @@ erro:
     Function ConferenciaF1Mesa(ByVal Conn As String, ByVal PTProducao As String, ByVal ArquivoINI As String, ByVal Mesa As String, ByVal OpTela As String, ByVal Terminal As String, ByVal ECF_OK As Boolean, ByVal ModeloECF As String) As Boolean
 
         ConferenciaF1Mesa = False
+
+        Dim objConexao As SqlConnection = Nothing
 
         Try
 
@@ -376,7 +384,7 @@ erro:
             Dim objDataReader1 As SqlDataReader
 
             'declaro a conexao
-            Dim objConexao As New SqlConnection(Conn)
+            objConexao = New SqlConnection(Conn)
 
             'tento definir o comando que ira ser executado
             objComando1 = New SqlCommand("Execute Vendas_Seleciona_Mesa_Agrupada " & Formata_Numerico_Dados(Mesa), objConexao)
@@ -579,6 +587,10 @@ erro:
 
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
+
+        Finally
+
+            If objConexao IsNot Nothing Then objConexao.Dispose()
 
         End Try
 
