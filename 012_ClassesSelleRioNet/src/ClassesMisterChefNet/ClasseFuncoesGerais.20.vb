@@ -106,7 +106,7 @@ Partial Public Class ClasseFuncoesGerais
                     IsMesa = True
                 Case "Cartão"
                     IsMesa = True
-                Case "Balcao"
+                Case "Balcao", "Balcão"
                     IsRetirada = True
                     IsMesa = True
                 Case "Entrega"
@@ -134,8 +134,8 @@ Partial Public Class ClasseFuncoesGerais
                         Return False
                     End If
 
-                    CodigoCliente = Retorno7
-                    LojaCliente = Retorno6
+                    CodigoCliente = Retorno6
+                    LojaCliente = Retorno7
 
                     If Retorno3 <> "" And Retorno5 <> "" Then
                         ' DateDiff by minute counts minute boundaries crossed, not elapsed
@@ -283,7 +283,7 @@ Partial Public Class ClasseFuncoesGerais
 
                         Call MsgBox("Erro ao carregar o caracter expandido !", MsgBoxStyle.Critical, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
 
-                        Return Retorno
+                        Return False
 
                     End If
 
@@ -312,7 +312,7 @@ Partial Public Class ClasseFuncoesGerais
 
                         Call MsgBox("Erro ao carregar o caracter expandido !", MsgBoxStyle.Critical, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
 
-                        Return Retorno
+                        Return False
 
                     End If
 
@@ -344,7 +344,7 @@ Partial Public Class ClasseFuncoesGerais
 
                             Call MsgBox("Erro ao carregar o caracter expandido !", MsgBoxStyle.Critical, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
 
-                            Return Retorno
+                            Return False
 
                         End If
 
@@ -537,6 +537,8 @@ Partial Public Class ClasseFuncoesGerais
                 oOleDBcmd.Connection.Close()
             End If
 
+        Finally
+            If oOleDBconn IsNot Nothing Then oOleDBconn.Dispose()
         End Try
 
     End Function
