@@ -178,10 +178,10 @@ Partial Public Class ClasseFuncoesGerais
 
 
             ' Runs only after the copy succeeded. A failed copy exits before this point, so the
-            ' rows keep Novo = 1 and are sent again next time. This update goes through ConnR,
-            ' while the insert used ConnL.
+            ' rows keep Novo = 1 and are sent again next time. This update goes through ConnL,
+            ' the same connection the insert read from.
             sqlUpdate = "UPDATE [Clientes] SET [Novo] = 0 WHERE [Novo] = 1"
-            If DBUtil.QueryExecuteBD(ConnR, sqlUpdate, False, True, False) = True Then
+            If DBUtil.QueryExecuteBD(ConnL, sqlUpdate, False, True, False) = True Then
                 TabelasClientesInsert = True
             Else
                 TabelasClientesInsert = False
