@@ -43,8 +43,8 @@ Partial Public Class ClasseFuncoesGerais
 
                 ' Covers rows with no unified till. The next line covers rows whose unified till
                 ' equals this till. Together they reset the send flag for the whole close.
-                If Not QueryExecuteBD(ConnR, "UPDATE [Conta Corrente Assinada] SET [Gravar em Moviment] = 0 WHERE [Nº Caixa] = " & Converters.crtNumero(arzCaixa) & " AND [Nº Fechamento] = " & Converters.crtNumero(Fechamento) & " AND [Loja] = " & Converters.crtNumero(Loja) & " AND [Nº Caixa Unificado] IS NULL", False, True, False) Then TabelasCaixaDelete = True : Exit Function
-                If Not QueryExecuteBD(ConnR, "UPDATE [Conta Corrente Assinada] SET [Gravar em Moviment] = 0 WHERE [Nº Caixa Unificado] = " & Converters.crtNumero(arzCaixa) & " AND [Nº Fechamento] = " & Converters.crtNumero(Fechamento) & " AND [Loja] = " & Converters.crtNumero(Loja), False, True, False) Then TabelasCaixaDelete = True : Exit Function
+                If Not QueryExecuteBD(ConnR, "UPDATE [Conta Corrente Assinada] SET [Gravar em Moviment] = 0 WHERE [Nº Caixa] = " & Converters.crtNumero(arzCaixa) & " AND [Nº Fechamento] = " & Converters.crtNumero(Fechamento) & " AND [Loja] = " & Converters.crtNumero(Loja) & " AND [Nº Caixa Unificado] IS NULL", False, True, False) Then TabelasCaixaDelete = False : Exit Function
+                If Not QueryExecuteBD(ConnR, "UPDATE [Conta Corrente Assinada] SET [Gravar em Moviment] = 0 WHERE [Nº Caixa Unificado] = " & Converters.crtNumero(arzCaixa) & " AND [Nº Fechamento] = " & Converters.crtNumero(Fechamento) & " AND [Loja] = " & Converters.crtNumero(Loja), False, True, False) Then TabelasCaixaDelete = False : Exit Function
 
                 ' These local tables are emptied completely, not filtered by till, close or store.
                 If Not QueryExecuteBD(ConnL, "DELETE FROM [Conta Corrente Assinada Local]", False, True, False) Then TabelasCaixaDelete = False : Exit Function
