@@ -519,7 +519,7 @@ Partial Public Class ClasseFuncoesGerais
             sqlCmd.ExecuteNonQuery()
             sqlCmd.Connection.Close()
         Catch ex As Exception
-
+            sqlCmd.Connection.Close()
         End Try
 
         sqlCmdIns = New SqlCommand("INSERT INTO Fotos([Código Cliente], Foto,Loja) VALUES (@Codigo,@Foto,@Loja)", sqlCon)
@@ -536,6 +536,8 @@ Partial Public Class ClasseFuncoesGerais
         Catch EX As Exception
             MontaMsgErro(EX.Message, True)
             MontaInsertErro(EX.Message)
+        Finally
+            sqlCon.Dispose()
         End Try
 
         Return Retorno
