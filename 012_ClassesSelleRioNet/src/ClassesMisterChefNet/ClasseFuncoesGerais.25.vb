@@ -86,7 +86,7 @@ Partial Public Class ClasseFuncoesGerais
             End If
 
             If FrmVenda = "NFe" Then
-                EstoqueOnline = False
+                Estoque_Online = False
             End If
 
             Dim StrEstoque As String = "Execute Estoque_Seleciona_Compos_Produto " & Formata_Numerico_Dados(ProdutoNivel_1) & "," & Formata_Numerico_Dados(Loja) & "," & banco(Estoque_Online)
@@ -232,10 +232,11 @@ Partial Public Class ClasseFuncoesGerais
                                                          ByVal Loja As String, ByVal TemWEB As Boolean, Optional EstoqueOnline As Boolean = False, _
                                                          Optional ByVal tratarErro As Boolean = True) As Boolean
         SelectProdutosParaBaixarEstoqueCompo = False
+        Dim cnNew As SqlConnection = Nothing, cmdNew As SqlCommand, Rst As SqlDataReader = Nothing
         Try
 
             Dim sql As String
-            Dim cnNew As New SqlConnection(strConn), cmdNew As SqlCommand, Rst As SqlDataReader
+            cnNew = New SqlConnection(strConn)
             cnNew.Open()
             ' Each grouped composite product is expanded through its composition. Processing stops
             ' at the first one that fails.
@@ -258,6 +259,8 @@ Partial Public Class ClasseFuncoesGerais
 
             Return True
         Catch ex As Exception
+            If Rst IsNot Nothing Then Rst.Close()
+            If cnNew IsNot Nothing Then cnNew.Close()
             If tratarErro Then MsgBox(ex.Message) Else Throw ex
         End Try
     End Function
@@ -299,10 +302,10 @@ Partial Public Class ClasseFuncoesGerais
 
                     If Not RetornaDados("[Quantidade Estoque],[Produto Composto],[Processado],[Estoque OnLine],[Código Produto]", _
                                         "[Estoque]", Loja, CodigoComposicao, strConn, TemWEB) Then Exit Function
-                    ' If a component has no stock row, the whole method returns True here, so the
-                    ' remaining components in the loop are not processed.
+                    ' If a component has no stock row, it is skipped and the loop moves on to the
+                    ' remaining components.
                     If Retorno Is Nothing Then
-                        Return True
+                        Continue For
                     End If
 
                     Dim qtdeEstoque_1 As String = Retorno(1)
@@ -322,7 +325,7 @@ Partial Public Class ClasseFuncoesGerais
                                 If Not RetornaDados("[Quantidade Estoque],[Produto Composto],[Processado],[Estoque OnLine],[Código Produto]", _
                                                     "[Estoque]", Loja, CodigoComposicao_2, strConn, TemWEB) Then Exit Function
                                 If Retorno Is Nothing Then
-                                    Return True
+                                    Continue For
                                 End If
 
                                 Dim qtdeEstoque_2 As String = Retorno(1)
