@@ -146,6 +146,7 @@ Namespace ClassesMisterChefNet
             Next
 
             If Not mDS Is Nothing Then mDS.Dispose()
+            VerificarBaixaEstoque = True
 
         End Function
 
@@ -356,6 +357,7 @@ Namespace ClassesMisterChefNet
                 CancelaCuponsRecebido = False
                 Exit Function
             End If
+            CancelaCuponsRecebido = True
         End Function
 
     End Class
