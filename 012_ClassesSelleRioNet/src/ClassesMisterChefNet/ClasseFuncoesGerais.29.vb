@@ -159,7 +159,7 @@ Partial Public Class ClasseFuncoesGerais
                     ' Rows sharing a "Contador Inteiros" value belong to one whole item, and only
                     ' the first row of the group shows its price. For two halves both with counter
                     ' 5, the first row shows the price and the second shows a blank total.
-                    If ContarInteiros <> ds.Tables(0).Rows(i).Item("Contador Inteiros") Then
+                    If IsDBNull(ds.Tables(0).Rows(i).Item("Contador Inteiros")) OrElse ContarInteiros <> ds.Tables(0).Rows(i).Item("Contador Inteiros") Then
                         Preco = Formata_Texto_Fixo(Space(1), 10, 1)
                         total = Formata_Texto_Fixo(FormataPreco(ds.Tables(0).Rows(i).Item("Preço")), 11, 3)
                     Else
@@ -170,7 +170,7 @@ Partial Public Class ClasseFuncoesGerais
                 ' This must run after the comparison above, because it stores this row's group for
                 ' the next row.
                 If IsDBNull(ds.Tables(0).Rows(i).Item("Contador Inteiros")) = True Then
-                    ContarInteiros = VazioTxt
+                    ContarInteiros = 0
                 Else
                     ContarInteiros = ds.Tables(0).Rows(i).Item("Contador Inteiros")
                 End If
