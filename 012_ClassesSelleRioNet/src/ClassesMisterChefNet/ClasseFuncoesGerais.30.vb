@@ -135,6 +135,8 @@ Partial Public Class ClasseFuncoesGerais
             dtsFormas = RetornaDataSet(ConnLocal, StrSQL, False, True)
 
             For i = 0 To dtsFormas.Tables(0).Rows.Count - 1
+                FormaPagamento = Space(25)
+                ValorTotal = Util.Conversoes.Converters.Formata_Texto_Fixo(FormatNumber(0, 2), 15, 3)
                 If Not IsDBNull(dtsFormas.Tables(0).Rows(i)("Tipo Pagamento")) Then
                     FormaPagamento = Util.Conversoes.Converters.Formata_Texto_Fixo(dtsFormas.Tables(0).Rows(i)("Tipo Pagamento"), 25, 1)
                 End If
