@@ -503,9 +503,9 @@ Partial Public Class ClasseFuncoesGerais
                                                 C_dsNullCampo(drt_Produtos.Tables(0).Rows(i), "Observação", False, ""),
                                                 paraLinha,
                                                 fim) Then
-                            ' A failed ticket stops the remaining tickets but still reports
-                            ' success.
-                            Return True
+                            ' A failed ticket stops the remaining tickets and reports
+                            ' failure.
+                            Return False
                         End If
 
                         If TextoCaixaECF <> "" Then
@@ -536,7 +536,7 @@ Partial Public Class ClasseFuncoesGerais
                                             C_dsNullCampo(drt_Preparados.Tables(0).Rows(i), "Observação", False, ""),
                                             paraLinha,
                                             fim) Then
-                        Return True
+                        Return False
                     End If
 
                     If TextoCaixaECF <> "" Then
