@@ -508,7 +508,9 @@ Partial Public Class ClasseFuncoesGerais
             Else
                 Impr_ArquivoSpoolW = "\\" & ImpressaoMaquina & "\Spool\" & ImpressaoData & ImpressaoControle & ".txt"
             End If
-            If ValidaImpressao(True) = True AndAlso Util.FileIO.Grava_Arquivo_Texto(Impr_ArquivoSpoolW, Impr_CabecalhoString) = False Then
+            If ValidaImpressao(True) = False Then
+                Exit Function
+            ElseIf Util.FileIO.Grava_Arquivo_Texto(Impr_ArquivoSpoolW, Impr_CabecalhoString) = False Then
                 MontaMsgBox("Erro ao tentar imprimir no computador: " & ImpressaoMaquina & vbCr & MENSAGEM_ERRO, CStr(3), Config.paf_nome)
                 Exit Function
             End If
