@@ -26,7 +26,7 @@ Partial Public Class ClasseFuncoesGerais
             If PalavraCabecalho <> "" Then
                 CarregaFonteImpressao(StringConnL, NomePonto, arqINI, Terminal)
             Else
-                MsgBox("Erro ao ler arquivo " & arqINI & " de impressão do ponto: " & NomePonto, MsgBoxStyle.YesNoCancel, Config.paf_nome)
+                MsgBox("Erro ao ler arquivo " & arqINI & " de impressão do ponto: " & NomePonto, MsgBoxStyle.Critical, Config.paf_nome)
                 ' Exit Function here returns False, since the return value was never set.
                 Exit Function
             End If
@@ -413,7 +413,7 @@ Partial Public Class ClasseFuncoesGerais
                 MsgBox("Registro: " & Registro & vbCr & _
                        "Campo: " & Campo & vbCr & _
                        "Tamanho aceito: " & Tamanho & vbCr & _
-                       "Tamanho do texto:" & Len(Texto), MsgBoxStyle.Exclamation, Config.paf_nome)
+                       "Tamanho do texto:" & Len(strTextoPadrao), MsgBoxStyle.Exclamation, Config.paf_nome)
                 Return C_dblCampo(0).ToString(basformato)
             End If
 
