@@ -168,7 +168,7 @@ Partial Public Class ClasseFuncoesGerais
             ' literal. For example, D'Ouro becomes 'D''Ouro'.
             SQLRec = "SELECT * FROM [Formas de Pagamento] WHERE [Nome Forma Pagamento] = '" & Replace(Pagamento, "'", "''") & "' AND Loja = " & Val(Loja)
 
-            If ProcuraCampos("Conta p/ Depósito", "Plano de Contas 1", "Plano de Contas 2", "", "", "", "", "", "", "", strConn, SQLRec, False) Then
+            If ProcuraCampos("Conta p/ Depósito", "Plano de Contas 1", "Plano de Contas 2", "", "", "", "", "", "", "", strConn, SQLRec, TemWEB) Then
                 resp = True
             Else
                 Return False
@@ -301,7 +301,7 @@ Partial Public Class ClasseFuncoesGerais
             ' The new row is found again by the GUID created above, because that value is unique
             ' to this call. The result of this lookup is not checked, so resp stays True even if
             ' no row comes back.
-            ProcuraCampoBD("N Controle", "GUID", Conexao, "SELECT [N Controle], [GUID] FROM [Contas a Pagar] (nolock) WHERE [GUID] = '" & strGUID & "' AND [Loja] = " & crtNumero(Loja), Config.TemWEB)
+            ProcuraCampoBD("N Controle", "GUID", Conexao, "SELECT [N Controle], [GUID] FROM [Contas a Pagar] (nolock) WHERE [GUID] = '" & strGUID & "' AND [Loja] = " & crtNumero(Loja), TemWeb)
 
 
         Catch ex As Exception
