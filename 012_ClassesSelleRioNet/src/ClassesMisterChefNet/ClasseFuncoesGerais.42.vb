@@ -916,7 +916,7 @@ Partial Public Class ClasseFuncoesGerais
                     produtoItem.ValorDesconto = descontoSocioTorcedor 'VALOR DE DESCONTO DO SÓCIO TORCEDOR
                     produtoItem.ValorAcrescimo = 0 'VALOR DE ACRESCIMO REFERENTE)
                     produtoItem.CobrarServico = Convert.ToBoolean(dsAtendentes.Tables(0).Rows(n)("Cobrar Serviço"))
-                    produtoItem.CobrarServico = Convert.ToBoolean(dsAtendentes.Tables(0).Rows(n)("Cobrar Consumação"))
+                    produtoItem.CobrarConsumacao = Convert.ToBoolean(dsAtendentes.Tables(0).Rows(n)("Cobrar Consumação"))
                     produtoItem.EhAdicional = Convert.ToBoolean(dsAtendentes.Tables(0).Rows(n)("Adicional"))
                     produtoItem.CodProdutoPrincipalAdicional = Convert.ToInt64(dsAtendentes.Tables(0).Rows(n)("Código Adicional"))
                     produtoItem.GuidAdicional = If(IsDBNull(dsAtendentes.Tables(0).Rows(n)("GuidAdicional")), Nothing, CType(dsAtendentes.Tables(0).Rows(n)("GuidAdicional"), Guid))
@@ -1112,13 +1112,6 @@ Partial Public Class ClasseFuncoesGerais
                 dsAtendentes.Tables(0).Rows(n).Item("ID_FRACAO") = 0) Then
 
                     ValorSemFormatacao = FormataPreco(ProdutoPreco * QTDEProduto)
-                    ' This runs after ValorSemFormatacao is fixed. It changes only the printed
-                    ' unit column and the service base added below, never SubTotal.
-                    If QTDEProduto < 1 Then
-                        ProdutoPreco = ProdutoPreco - ((CDec(descontoSocioTorcedor) + CDec(VAlorDesconto)) * QTDEProduto)
-                    Else
-                        ProdutoPreco = ProdutoPreco - ((CDec(descontoSocioTorcedor) + CDec(VAlorDesconto)) / QTDEProduto)
-                    End If
 
                     If Config_Conta_Imprime_Produto_2_Linha Then 'Imprime em duas linhas
 
@@ -1386,7 +1379,7 @@ Partial Public Class ClasseFuncoesGerais
                     produtoItem.ValorDesconto = descontoSocioTorcedor 'VALOR DE DESCONTO DO SÓCIO TORCEDOR
                     produtoItem.ValorAcrescimo = C_decCampo(dsAtendentes.Tables(0).Rows(n)("AcrescimoFracionado")) 'VALOR DE ACRESCIMO REFERENTE)
                     produtoItem.CobrarServico = Convert.ToBoolean(dsAtendentes.Tables(0).Rows(n)("Cobrar Serviço"))
-                    produtoItem.CobrarServico = Convert.ToBoolean(dsAtendentes.Tables(0).Rows(n)("Cobrar Consumação"))
+                    produtoItem.CobrarConsumacao = Convert.ToBoolean(dsAtendentes.Tables(0).Rows(n)("Cobrar Consumação"))
                     produtoItem.ProdutoFracionado = Convert.ToBoolean(dsAtendentes.Tables(0).Rows(n)("1/3"))
                     produtoItem.IdFracao = Convert.ToInt32(dsAtendentes.Tables(0).Rows(n)("ID_FRACAO"))
                     produtoItem.ContadorInteiros = Convert.ToInt16(dsAtendentes.Tables(0).Rows(n)("Contador Inteiros"))
@@ -1664,8 +1657,8 @@ Partial Public Class ClasseFuncoesGerais
                             End If
                         Next
                         If dtvendas.Rows.Count > 0 AndAlso TotalSalesCmcost + TotalSalesCostumer > 0 And TotalSalesCmcost <= Conpenladopag Then
-                            If Config_Vendas_Cobrar_Servico And Not naoCobrarServico Then
-                                SubTotalServico = CDec(Conpenladopag * Config_Vendas_Valor_Servico)
+                            If Config_Vendas_Cobrar_Servico And Not naoCobrarServico And Not SemServico Then
+                                SubTotalServico = CDec(Conpenladopag)
                             Else
                                 SubTotalServico = 0
                             End If
