@@ -28,8 +28,7 @@ Partial Public Class ClasseFuncoesGerais
 
     ''' <summary>
     ''' The total is left in Retorno1, not in the return value. Errors in the query are caught and
-    ''' shown inside, so True still comes back and Retorno1 then holds the sum of the rows read
-    ''' before the error.
+    ''' shown inside, and False then comes back without a total being stored.
     ''' </summary>
     Public Function SubtotalNumeroRetorno(ByVal arzMesa As String, ByVal CobrarPrecoMaior As Boolean) As Boolean
         Try
@@ -69,12 +68,11 @@ Partial Public Class ClasseFuncoesGerais
                                 Else
                                     ' Split rows add their Preço once per group, with Quantidade
                                     ' ignored. Example: three rows with counter 7, ID_FRACAO 2 and
-                                    ' price 15 add 15, not 45. A row is added only when both its
-                                    ' counter and its ID_FRACAO differ from the previous split
-                                    ' row. Cont1 and VerificaDrawer start at 0, so a first split
-                                    ' row with ID_FRACAO 0, including NULL through ISNULL, is not
-                                    ' added.
-                                    If (Not CDbl(Dr1("Contador Inteiros")) = CDbl(Cont1)) And (VerificaDrawer <> Dr1("ID_FRACAO")) Then
+                                    ' price 15 add 15, not 45. A row is added when its counter or
+                                    ' its ID_FRACAO differs from the previous split row. Cont1 and
+                                    ' VerificaDrawer start at 0, so a first split row is added
+                                    ' unless both its counter and ID_FRACAO are 0.
+                                    If (Not CDbl(Dr1("Contador Inteiros")) = CDbl(Cont1)) Or (VerificaDrawer <> Dr1("ID_FRACAO")) Then
                                         Subtotal += CDbl(Dr1("Preço"))
                                     End If
                                     Cont1 = Dr1("Contador Inteiros")
@@ -95,6 +93,7 @@ Partial Public Class ClasseFuncoesGerais
                 ' Input is unblocked before the message box so the user can dismiss it.
                 Call KeyBloqueado(False)
                 MsgBox(ex.Message)
+                Exit Function
             Finally
                 Conn.Close()
             End Try
