@@ -297,10 +297,10 @@ Partial Public Class ClasseFuncoesGerais
             _spdNFeDatasetX.SetCampo("vPIS_W13=" & Replace(Replace(moeda(Total_PIS), ".", ""), ",", "."))
             _spdNFeDatasetX.SetCampo("vCOFINS_W14=" & Replace(Replace(moeda(Total_COFINS), ".", ""), ",", "."))
             _spdNFeDatasetX.SetCampo("vOutro_W15=" & Replace(Replace(moeda(Total_Outras_disp), ".", ""), ",", "."))
-            ' Total invoice value is products + BC_ICMS_Subs + services + freight + insurance +
+            ' Total invoice value is products + Total_ICMS_Subs + services + freight + insurance +
             ' other charges − discount. With products 100.00, freight 10.00, discount 5.00 and the
             ' rest zero, this sends 105.00.
-            _spdNFeDatasetX.SetCampo("vNF_W16=" & Replace(Replace(moeda(Total_Prod + BC_ICMS_Subs + Total_Servico + Total_Frete + Total_Seguro + Total_Outras_disp - Total_Desconto), ".", ""), ",", "."))
+            _spdNFeDatasetX.SetCampo("vNF_W16=" & Replace(Replace(moeda(Total_Prod + Total_ICMS_Subs + Total_Servico + Total_Frete + Total_Seguro + Total_Outras_disp - Total_Desconto), ".", ""), ",", "."))
 
 
             'Grupo W001 Total do PIS/ COFINS
