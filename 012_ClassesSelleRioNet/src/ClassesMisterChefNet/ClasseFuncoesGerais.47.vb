@@ -148,7 +148,8 @@ Partial Public Class ClasseFuncoesGerais
         ' Zero removes the time limit for this command only. The second shrink below keeps the
         ' default timeout.
         Comando.CommandTimeout = 0
-        Dim ConnectionSql As SqlConnection
+        Dim ConnectionSql As SqlConnection = Nothing
+        Try
         Conn.Open()
         Dim zReader As SqlDataReader
         zReader = Comando.ExecuteReader()
@@ -175,6 +176,13 @@ Partial Public Class ClasseFuncoesGerais
         ComandoAux = New SqlCommand("DBCC SHRINKfile (" & IndiceArquivo & "," & Tamanho & ") ", ConnectionSql)
         ComandoAux.ExecuteNonQuery()
         ConnectionSql.Close()
+        Retorno = True
+        Finally
+            Conn.Dispose()
+            If ConnectionSql IsNot Nothing Then
+                ConnectionSql.Dispose()
+            End If
+        End Try
         Return Retorno
     End Function
 
