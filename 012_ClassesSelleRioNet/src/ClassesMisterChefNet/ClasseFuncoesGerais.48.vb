@@ -116,9 +116,9 @@ Partial Public Class ClasseFuncoesGerais
     ''' </summary>
     Public Function importaPeltebexInventario(ByVal ConnL As String, ByVal ConnR As String, ByVal Web As Boolean, Optional tratarErro As Boolean = True) As Boolean
         Dim ret As Boolean = False
+        Dim SQlCon As New SqlConnection(ConnL)
         Try
 
-            Dim SQlCon As New SqlConnection(ConnL)
             Dim strSQL As String = "SELECT "
             strSQL += vbTab & "I.[Código Produto], "
             strSQL += vbTab & "E.[Nome Produto], "
@@ -182,6 +182,8 @@ Partial Public Class ClasseFuncoesGerais
             Else
                 Throw ex
             End If
+        Finally
+            SQlCon.Close()
         End Try
         Return ret
     End Function
