@@ -467,9 +467,9 @@ Namespace ClassesMisterChefNet
         Public Function CopyProdutoEspecial(ByVal StringConnR As String, ByVal LojaOrigem As String, ByVal CodigoOrigem As String, ByVal LojaDestino As String, ByVal CodigoDestino As String, ByVal WEB As Boolean) As Boolean
             Dim Cont As Integer
 
-            Dim DataReader As SqlDataReader
+            Dim DataReader As SqlDataReader = Nothing
             Dim myCommand2 As SqlCommand
-            Dim myConnection2 As SqlConnection
+            Dim myConnection2 As SqlConnection = Nothing
 
             Dim NewDs As DataSet
 
@@ -518,6 +518,13 @@ Namespace ClassesMisterChefNet
                 CopyProdutoEspecial = True
             Catch ex As Exception
                 MsgBox(ex.Message)
+            Finally
+                If DataReader IsNot Nothing AndAlso DataReader.IsClosed = False Then
+                    DataReader.Close()
+                End If
+                If myConnection2 IsNot Nothing AndAlso myConnection2.State = ConnectionState.Open Then
+                    myConnection2.Close()
+                End If
             End Try
         End Function
 
