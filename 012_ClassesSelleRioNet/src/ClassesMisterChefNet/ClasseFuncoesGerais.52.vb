@@ -117,7 +117,9 @@ Partial Public Class ClasseFuncoesGerais
                                       Optional ByVal Campo101 As String = "",
                                       Optional ByVal Campo102 As String = "") As Boolean
 
-        Dim inicia As Date
+        Dim inicia As Date = Now()
+        Dim dr As SqlClient.SqlDataReader = Nothing
+        Dim sqlConnR As SqlClient.SqlConnection = Nothing
         ' This stays False until every requested column has been copied. An exception partway
         ' through the copies therefore still returns False, even though some Retorno values were
         ' already overwritten.
@@ -518,15 +520,12 @@ Partial Public Class ClasseFuncoesGerais
                     FTPFlexivel.ExisteRegistro = True
                 End If
                 If Not dt Is Nothing Then
-                    FTPFlexivel.ExisteRegistro = False
+                    FTPFlexivel.ExisteRegistro = marcaExiste
                     dt.Dispose()
                 End If
 
             Else
 
-                Dim dr As SqlClient.SqlDataReader
-
-                Dim sqlConnR As SqlClient.SqlConnection
                 Dim sqlComR As SqlClient.SqlCommand
                 Dim marcaExiste As Boolean = True
 
@@ -923,7 +922,7 @@ Partial Public Class ClasseFuncoesGerais
                 ' The reader must be closed before its connection. When clsConnection supplied the
                 ' reader, closing it here is the only cleanup this method does.
                 If Not dr.IsClosed Then
-                    FTPFlexivel.ExisteRegistro = False
+                    FTPFlexivel.ExisteRegistro = marcaExiste
                     dr.Close()
                 End If
                 ' sqlConnR is assigned only when clsConnection is Nothing, so this check must stay
@@ -950,6 +949,11 @@ Partial Public Class ClasseFuncoesGerais
                 MsgBox("Sem comunicação com o Web Service. Verifique as configurações da rede!", MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
             Else
                 cErro.GravaLogErro(ex, Me, "Comando: " + Comando, True)
+            End If
+        Finally
+            If Not IsNothing(sqlConnR) Then
+                If Not IsNothing(dr) AndAlso Not dr.IsClosed Then dr.Close()
+                If sqlConnR.State = ConnectionState.Open Then sqlConnR.Close()
             End If
         End Try
         ' The result is False whenever the Catch ran, because registroEncontrado is set only after
