@@ -293,6 +293,9 @@ Partial Public Class ClasseFuncoesGerais
             Else
                 cErro.GravaLogErro(ex, Me, "Comando: " & Comando, True)
             End If
+        Finally
+            If Not Reader Is Nothing AndAlso Not Reader.IsClosed Then Reader.Close()
+            If Not ConexaoBanco Is Nothing AndAlso ConexaoBanco.State = ConnectionState.Open Then ConexaoBanco.Close()
         End Try
     End Function
 
