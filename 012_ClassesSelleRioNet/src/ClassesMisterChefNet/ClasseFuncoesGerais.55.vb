@@ -161,7 +161,7 @@ Partial Public Class ClasseFuncoesGerais
             Else
                 Dim cmd As SqlCommand
                 Dim dr As SqlDataReader
-                Dim conn As New SqlConnection(Conexao)
+                Using conn As New SqlConnection(Conexao)
                 cmd = New SqlCommand(Comando, conn)
                 ' A timeout of 0 makes ADO.NET wait with no limit, so a slow query blocks the
                 ' calling thread until it finishes.
@@ -273,6 +273,7 @@ Partial Public Class ClasseFuncoesGerais
                 If conn.State = ConnectionState.Open Then
                     conn.Close()
                 End If
+                End Using
             End If
         Catch ex As Exception
             ' KeyBloqueado(False) runs for every failure, before logging and before the message
@@ -323,7 +324,7 @@ Partial Public Class ClasseFuncoesGerais
             Else
                 Dim cmd As SqlCommand
                 Dim dr As SqlDataReader
-                Dim conn As New SqlConnection(Conexao)
+                Using conn As New SqlConnection(Conexao)
                 cmd = New SqlCommand(Comando, conn)
                 cmd.CommandTimeout = 0
                 conn.Open()
@@ -342,6 +343,7 @@ Partial Public Class ClasseFuncoesGerais
                 If conn.State = ConnectionState.Open Then
                     conn.Close()
                 End If
+                End Using
             End If
         Catch ex As Exception
             KeyBloqueado(False)
