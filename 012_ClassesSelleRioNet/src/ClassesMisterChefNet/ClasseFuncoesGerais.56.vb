@@ -92,6 +92,8 @@ Partial Public Class ClasseFuncoesGerais
     Public Function ConfiguracaoIniBD(ByVal StringConnL As String) As Boolean
         ConfiguracaoIniBD = False
         Dim Bem As Boolean
+        Dim readerConfig As SqlDataReader = Nothing
+        Dim SqlCon As SqlConnection = Nothing
         Try
             Bem = ComparaVersaoMC("01,26")
             If Not Bem Then
@@ -100,8 +102,7 @@ Partial Public Class ClasseFuncoesGerais
             End If
             Dim SqlCommand__1 As SqlCommand
             Dim sqlStr As String
-            Dim readerConfig As SqlDataReader
-            Dim SqlCon As SqlConnection = New SqlConnection(StringConnL)
+            SqlCon = New SqlConnection(StringConnL)
             sqlStr = "SELECT * FROM [Configura Ini] ORDER BY [Inteiro]"
             SqlCommand__1 = New SqlCommand(sqlStr, SqlCon)
             SqlCon.Open()
@@ -131,6 +132,13 @@ Partial Public Class ClasseFuncoesGerais
             End If
             ConfiguracaoIniBD = True
         Catch ex As Exception
+        Finally
+            If readerConfig IsNot Nothing AndAlso readerConfig.IsClosed = False Then
+                readerConfig.Close()
+            End If
+            If SqlCon IsNot Nothing Then
+                SqlCon.Dispose()
+            End If
         End Try
     End Function
     ''' <summary>
