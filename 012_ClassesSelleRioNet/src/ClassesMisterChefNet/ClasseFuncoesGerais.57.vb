@@ -128,11 +128,10 @@ Partial Public Class ClasseFuncoesGerais
 
                 ' TKT6808 Tratar expressão chave como tudo maiúsculo
                 retorno = Replace(retorno, "Cofins", "COFINS")
-                ' These match anywhere in the text, not just whole words, and run only when
-                ' ToLower is True.
-                retorno = Replace(retorno, "Icms", "ICMS")
-                retorno = Replace(retorno, "Iss", "ISS")
-                retorno = Replace(retorno, "Pis", "PIS")
+                ' These match whole words only, and run only when ToLower is True.
+                retorno = System.Text.RegularExpressions.Regex.Replace(retorno, "\bIcms\b", "ICMS")
+                retorno = System.Text.RegularExpressions.Regex.Replace(retorno, "\bIss\b", "ISS")
+                retorno = System.Text.RegularExpressions.Regex.Replace(retorno, "\bPis\b", "PIS")
 
             End If
 
