@@ -64,8 +64,9 @@ Namespace ClassesMisterChefNet
             Catch ex As SqlException
                 ' Only SqlException is logged here. Any other exception leaves the method.
                 Me.cErro.GravaLogErro(ex, Me, "", False)
+            Finally
+                conn.Close()
             End Try
-            conn.Close()
             Return Nothing
         End Function
 
@@ -241,6 +242,7 @@ Namespace ClassesMisterChefNet
                 strSql += "														X.COO = I1.COO " & vbCrLf
                 strSql += "														AND X.[Nº LOJA] = I1.[Nº LOJA] " & vbCrLf
                 strSql += "														AND X.[Nº SERIE ECF] = I1.[Nº SERIE ECF] " & vbCrLf
+                strSql += "														AND X.CANCELADO = 'N' " & vbCrLf
                 strSql += "														AND (X.QUANTIDADE * X.[VALOR UNITARIO]) > (I1.QUANTIDADE * I1.[VALOR UNITARIO]) " & vbCrLf
                 strSql += "													) " & vbCrLf
                 strSql += "								) " & vbCrLf
@@ -306,7 +308,8 @@ Namespace ClassesMisterChefNet
                 strSql += " 		AND I.CANCELADO = 'N' " & vbCrLf
                 strSql += " 		  " & vbCrLf
                 strSql += " 		  " & vbCrLf
-                strSql += " 	SELECT @DIF = (E.[DESCONTO SUBTOTAL] - SUM(I.[DESCONTO]))  " & vbCrLf
+                strSql += " 	SELECT @DIF = MAX(T.DIF)  " & vbCrLf
+                strSql += " 	FROM (SELECT (E.[DESCONTO SUBTOTAL] - SUM(I.[DESCONTO])) AS DIF  " & vbCrLf
                 strSql += " 	FROM   [ECF ITEM LOG LOCAL] I, [ECF LOG LOCAL] E  " & vbCrLf
                 strSql += " 	WHERE   " & vbCrLf
                 strSql += " 		    E.[Nº LOJA] = @LOJA_1  " & vbCrLf
@@ -315,7 +318,7 @@ Namespace ClassesMisterChefNet
                 strSql += " 		AND I.[COO] = @COOCURSOR  " & vbCrLf
                 strSql += " 		AND I.COO = E.COO		  " & vbCrLf
                 strSql += " 		AND I.CANCELADO = 'N'  " & vbCrLf
-                strSql += " 	GROUP BY E.[DESCONTO SUBTOTAL]  " & vbCrLf
+                strSql += " 	GROUP BY E.[Nº CAIXA], E.[DESCONTO SUBTOTAL]) T  " & vbCrLf
                 strSql += " 		  " & vbCrLf
                 strSql += "  " & vbCrLf
                 strSql += " SELECT @COOCURSOR, @DIF " & vbCrLf
@@ -323,9 +326,10 @@ Namespace ClassesMisterChefNet
                 strSql += " 	IF(@DIF > 0)  " & vbCrLf
                 strSql += " 	BEGIN  " & vbCrLf
                 strSql += " 		UPDATE I  " & vbCrLf
-                strSql += " 		SET I.[DESCONTO] =  I.[DESCONTO] + @DIF  " & vbCrLf
+                strSql += " 		SET I.[DESCONTO] =  I.[DESCONTO] + (E.[DESCONTO SUBTOTAL] - (SELECT SUM(I2.[DESCONTO]) FROM [ECF ITEM LOG LOCAL] I2 WHERE I2.COO = I.COO AND I2.[Nº LOJA] = I.[Nº LOJA] AND I2.[Nº CAIXA] = I.[Nº CAIXA] AND I2.CANCELADO = 'N'))  " & vbCrLf
                 strSql += " 		FROM   [ECF ITEM LOG LOCAL] I, [ECF LOG LOCAL] E  " & vbCrLf
                 strSql += " 		WHERE  " & vbCrLf
+                strSql += " 			    E.[DESCONTO SUBTOTAL] > (SELECT SUM(I2.[DESCONTO]) FROM [ECF ITEM LOG LOCAL] I2 WHERE I2.COO = I.COO AND I2.[Nº LOJA] = I.[Nº LOJA] AND I2.[Nº CAIXA] = I.[Nº CAIXA] AND I2.CANCELADO = 'N') AND  " & vbCrLf
                 strSql += " 			    E.[Nº LOJA] = @LOJA_1  " & vbCrLf
                 strSql += " 			AND E.[Nº LOJA] = I.[Nº LOJA]  " & vbCrLf
                 strSql += " 			AND E.[Nº CAIXA] = I.[Nº CAIXA]  " & vbCrLf
@@ -346,6 +350,7 @@ Namespace ClassesMisterChefNet
                 strSql += " 														X.COO = I1.COO  " & vbCrLf
                 strSql += " 														AND X.[Nº LOJA] = I1.[Nº LOJA]  " & vbCrLf
                 strSql += " 														AND X.[Nº CAIXA] = I1.[Nº CAIXA]  " & vbCrLf
+                strSql += " 														AND X.CANCELADO = 'N'  " & vbCrLf
                 strSql += " 														AND (X.QUANTIDADE * X.[VALOR UNITARIO]) > (I1.QUANTIDADE * I1.[VALOR UNITARIO])  " & vbCrLf
                 strSql += " 													)  " & vbCrLf
                 strSql += " 								)  " & vbCrLf
