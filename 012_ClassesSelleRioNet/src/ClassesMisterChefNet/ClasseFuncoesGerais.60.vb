@@ -89,8 +89,8 @@ Partial Public Class ClasseFuncoesGerais
 
         Try
             Dim mapeamentoColunaTabela As New Hashtable
-            Dim con As New SqlConnection(configConexaoSQL)
-            Dim com As New SqlCommand(String.Empty, con)
+            Using con As New SqlConnection(configConexaoSQL)
+            Using com As New SqlCommand(String.Empty, con)
             Dim estrutura As New List(Of String)
 
 
@@ -102,7 +102,7 @@ Partial Public Class ClasseFuncoesGerais
             ' empty name matches no table.
             com.Parameters.AddWithValue("@tabelaDestino", If(tabelaDestino, String.Empty))
 
-            Dim dt = com.ExecuteReader()
+            Using dt = com.ExecuteReader()
             ' When the table has no columns, the map comes back empty rather than Nothing.
             If dt.HasRows Then
                 While dt.Read()
@@ -137,6 +137,9 @@ Partial Public Class ClasseFuncoesGerais
             dt.Close()
 
             Return mapeamentoColunaTabela
+            End Using
+            End Using
+            End Using
         Catch ex As Exception
             Me.cErro.GravaLogErro(ex, Nothing, "prepararMapeamentoCampos", False)
         End Try
@@ -461,13 +464,13 @@ Partial Public Class ClasseFuncoesGerais
 
         Dim linhas As String() = texto.Split(vbLf)
         Dim linhabuffer As New StringBuilder()
-        Dim contador As Integer = 1
+        Dim contador As Integer = 0
 
         For i As Integer = 0 To linhas.Length - 1
 
 
             If contador = tamanhoBuffer Then
-                contador = 1
+                contador = 0
 
                 'Add o que já está em buffer.
                 Listabuffer.Add(linhabuffer.ToString)
