@@ -119,7 +119,7 @@ Partial Public Class ClasseFuncoesGerais
                     ' group total. Example: a discount of 1.00 over three items of 10.00 each
                     ' (total 30.00) gives 0.33 per item. The shares sum to 0.99, and the 0.01 left
                     ' over goes to the first item below.
-                    rateioDecascoLinha = IIf(relDtTotaisPorImposto("Total") > 0, FormataPreco(relDtTotaisPorImposto("ValorRateioDesconto") * (((findr("ValorUnitario")) * findr("QuantidadeCalculo")) / relDtTotaisPorImposto("Total"))), FormataPreco("0"))
+                    rateioDecascoLinha = If(CBool(relDtTotaisPorImposto("Total") > 0), FormataPreco(relDtTotaisPorImposto("ValorRateioDesconto") * (((findr("ValorUnitario")) * findr("QuantidadeCalculo")) / relDtTotaisPorImposto("Total"))), FormataPreco("0"))
 
                     findr("Desconto") += rateioDecascoLinha
                     ' Desconto accumulates across calls, but DescontoLinha keeps only this
@@ -138,7 +138,7 @@ Partial Public Class ClasseFuncoesGerais
                     ' When percentualDivisaoCupom is positive, it scales the item value before
                     ' taking its fraction of the group total. When it is zero or negative, the
                     ' item value is used as is.
-                    rateioAcrescimoLinha = IIf(relDtTotaisPorImposto("Total") > 0, FormataPreco(valorTotalPercentualDivisaoCupom * ((valorUnitario * IIf(percentualDivisaoCupom > 0, percentualDivisaoCupom, 1) * quantidadeCalculo) / totalLinha)), FormataPreco("0"))
+                    rateioAcrescimoLinha = If(CBool(relDtTotaisPorImposto("Total") > 0), FormataPreco(valorTotalPercentualDivisaoCupom * ((valorUnitario * IIf(percentualDivisaoCupom > 0, percentualDivisaoCupom, 1) * quantidadeCalculo) / totalLinha)), FormataPreco("0"))
                     findr("Acrescimo") += rateioAcrescimoLinha
                     sobraRateio += rateioAcrescimoLinha
 
@@ -242,14 +242,15 @@ Partial Public Class ClasseFuncoesGerais
                 Next
 
                 ' When the summed shortfall exceeds the summed excess, the difference is taken off
-                ' the first item of the first tax group in dtTotaisPorImposto.
+                ' the item with the largest discount in the first tax group in dtTotaisPorImposto.
                 If (sobraRateioDesconto > 0) Then
                     Dim impostoAtual As Decimal = C_decCampo(dtTotaisPorImposto.Rows(0)("Imposto").ToString)
                     Dim tributoAtual = dtTotaisPorImposto.Rows(0)("Tributo").ToString
                     Dim maiorValor As Decimal = C_decCampo(dtPrincipal.Compute("Max(Desconto)", "ImpostoReduzido = " _
                              & crtNumero(impostoAtual.ToString) & " AND Tributo = " & crtTexto(tributoAtual.ToString)))
                     Dim regMaiorValor() As DataRow = dtPrincipal.Select("ImpostoReduzido = " _
-                           & crtNumero(impostoAtual.ToString) & " AND Tributo = " & crtTexto(tributoAtual.ToString))
+                           & crtNumero(impostoAtual.ToString) & " AND Tributo = " & crtTexto(tributoAtual.ToString) _
+                           & " AND Desconto = " & crtNumero(maiorValor.ToString))
 
 
                     If (regMaiorValor.Length > 0) Then
