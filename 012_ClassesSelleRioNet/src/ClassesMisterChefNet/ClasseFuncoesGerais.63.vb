@@ -33,6 +33,7 @@ Partial Public Class ClasseFuncoesGerais
                         mesasAgrupadas.Add(mesa)
                     End If
 
+                    Dim saidaBloqueadaInformada As Boolean = saidaBloqueada
                     For Each mesaItem In mesasAgrupadas
                         Dim id_arquivo As String = mesaItem
 
@@ -40,7 +41,7 @@ Partial Public Class ClasseFuncoesGerais
                             id_arquivo = RenroNex.Extensions.MaskedStringExtensionMethods.FormartarZerosAEsquerda(id_arquivo, Config_Perifericos_MascaraIntegracaoCatraca)
                         End If
 
-                        If Not saidaBloqueada And Not liberarCartaoCatraca Then
+                        If Not saidaBloqueadaInformada And Not liberarCartaoCatraca Then
                             ProcuraCampoBD1("Total", Configuracoes.Config.ConexaoDados, "SELECT COUNT(MESA) AS Total FROM [Movimentação] WHERE Mesa = " & Numero.banco(id_arquivo, False), Configuracoes.Config.TemWEB, True)
                             saidaBloqueada = C_decCampo(Retorno1) > 0
                         End If
@@ -98,6 +99,10 @@ Partial Public Class ClasseFuncoesGerais
             dtCartoes = GetDataTable(ConexaoDados, "[ObterCartaoCreditoAuttar] " & Texto.banco(codigoBandeira), True)
         End If
 
+        If dtCartoes Is Nothing Then
+            Return Nothing
+        End If
+
         If dtCartoes.Rows.Count = 0 Then
             If Config.ConfiguracaoTefDll.NomeTef.ToUpper = "AUTTAR" Then
                 ProcuraCampos1("COD_BANDEIRA", Configuracoes.Config.ConexaoDados, "[ObterCodigoBandeiraCartaoAuttar] " & Texto.banco(codigoBandeira), Configuracoes.Config.TemWEB)
@@ -146,6 +151,7 @@ Partial Public Class ClasseFuncoesGerais
 
         conexaoOleDb.ConnectionString = "Provider=Microsoft.jet.oledb.4.0;Data Source=" & nomeArquivo & ";Persist Security Info=False"
         conexaoOleDb.Open()
+        Try
 
         tabelas = carregarTabelas(conexaoOleDb)
         If (pularTabelas Is Nothing) Then
@@ -153,7 +159,7 @@ Partial Public Class ClasseFuncoesGerais
         End If
         pularTabelas = pularTabelas.Select(Of String)(Function(x) x.ToLower()).ToArray()
 
-        If Not tabelas Is Nothing And tabelas.Count > 0 Then
+        If Not tabelas Is Nothing AndAlso tabelas.Count > 0 Then
             For Each nomeTabela As String In tabelas
                 If pularTabelas.Contains(nomeTabela.ToLower) Then
                     Continue For
@@ -229,8 +235,10 @@ Partial Public Class ClasseFuncoesGerais
             Next
         End If
 
-        conexaoOleDb.Close()
-        conexaoOleDb.Dispose()
+        Finally
+            conexaoOleDb.Close()
+            conexaoOleDb.Dispose()
+        End Try
 
         Return True
     End Function
@@ -364,7 +372,7 @@ Partial Public Class ClasseFuncoesGerais
         Dim strTextoImpressaoPOS As String = ""
         Dim str As String = ""
 
-        CarregaFonteImpressao(strConn, PontoProducao, ArquivoINI, Config.TerminalNumero)
+        CarregaFonteImpressao(strConn, PontoProducao, ArquivoINI, terminal)
 
         For i = 0 To TextoImpressao.Length
 
