@@ -60,8 +60,8 @@ Partial Public Class ClasseFuncoesGerais
                     ' can differ per register. Unlike the database settings, they are always
                     ' overwritten: a value of 1 gives True, while the default "0" from a missing
                     ' key, or any other value, gives False.
-                    If Configuracoes.Config.LeDadoArquivoIni("Caixa", "Servico Destacado", "0", "C:\Ms\MisterChefNet\Misterchefnet.ini") = 1 Then Configuracoes.Config.Config_Conta_Imprime_Servico_Destacado = True Else Configuracoes.Config.Config_Conta_Imprime_Servico_Destacado = False
-                    If Configuracoes.Config.LeDadoArquivoIni("Caixa", "Nao Agrupar Cancelados", "0", "C:\Ms\MisterChefNet\Misterchefnet.ini") = 1 Then Configuracoes.Config.Config_Conta_Nao_Agrupar_Cancelados = True Else Configuracoes.Config.Config_Conta_Nao_Agrupar_Cancelados = False
+                    If Val(Configuracoes.Config.LeDadoArquivoIni("Caixa", "Servico Destacado", "0", "C:\Ms\MisterChefNet\Misterchefnet.ini")) = 1 Then Configuracoes.Config.Config_Conta_Imprime_Servico_Destacado = True Else Configuracoes.Config.Config_Conta_Imprime_Servico_Destacado = False
+                    If Val(Configuracoes.Config.LeDadoArquivoIni("Caixa", "Nao Agrupar Cancelados", "0", "C:\Ms\MisterChefNet\Misterchefnet.ini")) = 1 Then Configuracoes.Config.Config_Conta_Nao_Agrupar_Cancelados = True Else Configuracoes.Config.Config_Conta_Nao_Agrupar_Cancelados = False
                     ' This read comes after the ini lookups, so a failure there also leaves this
                     ' setting and everything below it unloaded.
                     If Not IsDBNull(Ds.Tables(0).Rows(0)("Alertar Repique Dinheiro")) Then Configuracoes.Config.Config_Conta_Alerta_Repique_Dinheiro = Convert.ToString(Ds.Tables(0).Rows(0)("Alertar Repique Dinheiro"))
