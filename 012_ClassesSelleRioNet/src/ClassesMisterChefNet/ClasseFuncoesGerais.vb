@@ -309,9 +309,6 @@ Partial Public Class ClasseFuncoesGerais
             LerConfiguracoesFiscais(conexaoBD)
             LerConfiguracoesNFe(conexaoBD)
             LerConfiguracoesTefDll(conexaoBD)
-            ' The cashier printer model comes from the INI, with "MECAF 402" as the default.
-            ' LerConfiguracoesSat uses it to look up the printer control characters.
-            LerConfiguracoesSat(conexaoBD, Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA CAIXA", "Modelo", "MECAF 402", "C:\ms\misterchefnet\misterchefnet.ini"))
 
 
             Dim TelaVenda As Integer
@@ -351,9 +348,13 @@ Partial Public Class ClasseFuncoesGerais
                 Configuracoes.Config.TerminalNumero = (C_intCampo(Configuracoes.Config.CaixaNumero) + 31).ToString
             End If
 
+            ' The cashier printer model comes from the INI, with "MECAF 402" as the default.
+            ' LerConfiguracoesSat uses it to look up the printer control characters.
+            LerConfiguracoesSat(conexaoBD, Configuracoes.Config.LeDadoArquivoIni("IMPRESSORA CAIXA", "Modelo", "MECAF 402", "C:\ms\misterchefnet\misterchefnet.ini"))
+
             ' This runs after LerConfiguracoesSat, so the value from the security string always
             ' replaces the one read from the table, even when it is blank.
-            Configuracoes.Config.ConfiguracoesSat.CnpjEmpresaDesenvolvedora = Meio(verificaSeguranca, 3161, 20).Trim
+            If Configuracoes.Config.ConfiguracoesSat IsNot Nothing Then Configuracoes.Config.ConfiguracoesSat.CnpjEmpresaDesenvolvedora = Meio(verificaSeguranca, 3161, 20).Trim
 
             ' A blank field means printing is on by default.
             If Strings.Mid(verificaSeguranca, 2751, 10).Trim = "" Then ComPrint = True Else ComPrint = Converters.CBool2(Strings.Mid(verificaSeguranca, 2751, 10).Trim)
