@@ -75,7 +75,7 @@ Public Class ClassesInternet
     Private Declare Function FtpGetFile Lib "wininet.dll" Alias "FtpGetFileA" (ByVal hConnect As Integer, ByVal lpszRemoteFile As String, ByVal lpszNewFile As String, ByVal fFailIfExists As Integer, ByVal dwFlagsAndAttributes As Integer, ByVal dwFlags As Integer, ByRef dwContext As Integer) As Boolean
     Private Declare Function FtpPutFile Lib "wininet.dll" Alias "FtpPutFileA" (ByVal hConnect As Integer, ByVal lpszLocalFile As String, ByVal lpszNewRemoteFile As String, ByVal dwFlags As Integer, ByVal dwContext As Integer) As Boolean
     Private Declare Function InternetGetLastResponseInfo Lib "wininet.dll" Alias "InternetGetLastResponseInfoA" (ByRef lpdwError As Integer, ByVal lpszBuffer As String, ByRef lpdwBufferLength As Integer) As Boolean
-    Private Declare Function InternetFindNextFile Lib "wininet.dll" Alias "InternetFindNextFileA" (ByVal hFind As Long, ByVal lpvFindData As WIN32_FIND_DATA) As Long
+    Private Declare Function InternetFindNextFile Lib "wininet.dll" Alias "InternetFindNextFileA" (ByVal hFind As Integer, ByRef lpvFindData As WIN32_FIND_DATA) As Integer
     Private Declare Function FtpFindFirstFile Lib "wininet.dll" Alias "FtpFindFirstFileA" (ByVal hFtpSession As Integer, ByVal lpszSearchFile As String, ByRef lpFindFileData As WIN32_FIND_DATA, ByVal dwFlags As Integer, ByVal dwContent As Integer) As Integer
     ''' <summary>
     ''' Indices 0 to 1000, so at most 1001 names are held.
@@ -113,6 +113,7 @@ Public Class ClassesInternet
 
             If hFTPSession = 0 Then
                 UploadArquivoFTP = False
+                InternetCloseHandle(hInternet)
                 GravaLogFTP(1, Diretorio & " - " & Arquivo, "Diretório de Origem não encontrado.", Data_Movimento_Agora)
                 Exit Function
             End If
@@ -177,6 +178,7 @@ Public Class ClassesInternet
             InternetCloseHandle(hInternet)
             GravaLogFTP(1, Diretorio & " - " & Arquivo, "", Data_Movimento_Agora)
         Catch e As Exception
+            UploadArquivoFTP = False
             GravaLogFTP(1, Diretorio & " - " & Arquivo, e.Message, Data_Movimento_Agora)
             MsgBox(e.Message)
         End Try
@@ -260,6 +262,7 @@ Public Class ClassesInternet
                 hInternet = InternetOpen(strAgent, INTERNET_OPEN_TYPE_PRECONFIG, strProxy, strBypass, 0)
                 hFTPSession = InternetConnect(hInternet, ftpSite, FTPPorta, ftpUsuario, ftpSenha, INTERNET_SERVICE_FTP, IIf(True, INTERNET_FLAG_PASSIVE, 0), 0)
                 If hFTPSession = 0 Then
+                    InternetCloseHandle(hInternet)
                     GravaLogFTP(0, arqDiretorio, "Diretório de Origem não encontrado.", Data_Movimento_Agora)
                     SiteDownloadGenerico = False
                     Exit Function
@@ -303,6 +306,7 @@ Public Class ClassesInternet
                     Exit Function
                 End If
                 NomeArquivoServidor = DadosArquivo.cFileName
+                InternetCloseHandle(hFind)
                 ' The name comes from the server and is joined to arqDestino. It is rejected if it
                 ' is empty, "." or "..", or contains characters not allowed in a file name, which
                 ' include path separators.
@@ -340,6 +344,8 @@ Public Class ClassesInternet
                             GravaLogFTP(0, arqDiretorio, "Arquivo não validado.", Data_Movimento_Agora)
                             Exit Function
                         End If
+                        InternetCloseHandle(hFTPSession)
+                        InternetCloseHandle(hInternet)
                         tentativas += 1
                         Continue Do
                     End If
@@ -390,6 +396,7 @@ Public Class ClassesInternet
             hInternet = InternetOpen(strAgent, INTERNET_OPEN_TYPE_PRECONFIG, strProxy, strBypass, 0)
             hFTPSession = InternetConnect(hInternet, site, INTERNET_DEFAULT_FTP_PORT, log_in_site, senha_site, INTERNET_SERVICE_FTP, IIf(True, INTERNET_FLAG_PASSIVE, 0), 0)
             If hFTPSession = 0 Then
+                InternetCloseHandle(hInternet)
                 Lista_Arquivos_Site = False
                 Exit Function
             End If
@@ -456,7 +463,7 @@ Public Class ClassesInternet
                     iRet = InternetFindNextFile(lEnumHandle, wfdFiles)
                     If 0 = iRet Then Exit Do
                     ' Keeps only the text before the first NUL in the fixed-size name buffer.
-                    Lista_Site(i).arquivo = Left(wfdFiles.cFileName, InStr(1, wfdFiles.cFileName, Chr(0)) - 1)
+                    Lista_Site(i).arquivo = Split(wfdFiles.cFileName, Chr(0))(0)
                 Loop
 
                 InternetCloseHandle(lEnumHandle)
@@ -652,6 +659,7 @@ Public Class ClassesInternet
         Catch ex As Exception
             ' With dispararExcecao the caller receives the exception and nothing is logged.
             ' Otherwise it is logged, and exibirErro decides whether it is shown.
+            If (anexo IsNot Nothing) Then anexo.Dispose()
             If dispararExcecao Then Throw ex
             ComCLS.cErro.GravaLogErro(ex, Nothing, "", exibirErro)
         End Try
@@ -728,10 +736,13 @@ Public Class ClassesInternet
 
             hFTPSession = InternetConnect(hInternet, ServerName, INTERNET_DEFAULT_FTP_PORT, sUserName, sPassword, INTERNET_SERVICE_FTP, IIf(True, INTERNET_FLAG_PASSIVE, 0), 0)
             If hFTPSession = 0 Then
+                InternetCloseHandle(hInternet)
                 ValidaConexao = False
                 Exit Try
             End If
 
+            InternetCloseHandle(hFTPSession)
+            InternetCloseHandle(hInternet)
             ValidaConexao = True
 
         Catch e As Exception
@@ -768,6 +779,7 @@ Public Class ClassesInternet
             hInternet = InternetOpen(strAgent, INTERNET_OPEN_TYPE_PRECONFIG, strProxy, strBypass, 0)
             hFTPSession = InternetConnect(hInternet, Site, INTERNET_DEFAULT_FTP_PORT, Usuario, Password, INTERNET_SERVICE_FTP, IIf(True, INTERNET_FLAG_PASSIVE, 0), 0)
             If hFTPSession = 0 Then
+                InternetCloseHandle(hInternet)
                 ValidaFileOK = False
                 Exit Function
             End If
@@ -793,6 +805,7 @@ Public Class ClassesInternet
                 Exit Function
             End If
             NomeArquivoServidor = ftp_class.cFileName
+            InternetCloseHandle(lEnumHandle)
             ' Only the low 32 bits of the remote size are read, so the comparison below works on
             ' that part alone.
             Tamanho_Arq_Copiado = ftp_class.nFileSizeLow
