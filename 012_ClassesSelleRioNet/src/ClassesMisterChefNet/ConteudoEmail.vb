@@ -18,7 +18,7 @@ Public Class ConteudoEmail
         ' an empty result clears Subject and Body.
         If DsEmail.Tables(0).Rows.Count > 0 Then
             If Not IsDBNull(DsEmail.Tables(0).Rows(0)("ID_TIPO")) Then
-                tipo = CType(Convert.ToInt32(DsEmail.Tables(0).Rows(0)("ID_TIPO")), TipoEmailEnum)
+                TipoEmail = CType(Convert.ToInt32(DsEmail.Tables(0).Rows(0)("ID_TIPO")), TipoEmailEnum)
             End If
 
             If Not IsDBNull(DsEmail.Tables(0).Rows(0)("SUBJECT")) Then
