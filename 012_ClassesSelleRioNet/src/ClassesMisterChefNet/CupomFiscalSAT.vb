@@ -340,6 +340,7 @@ Public Class CupomFiscalSAT
         End If
 
         _emissaoCFe.ValorAproxTribOlhoNoImposto = _comCls.C_decCampo(totalFederal) + _comCls.C_decCampo(totalEstadual) + _comCls.C_decCampo(totalMunicipal)
+        cfe.InfCFe.Total.ValorAproximadoTributos12741 = _emissaoCFe.ValorAproxTribOlhoNoImposto
 
         cfe.InfCFe.InfAdic = CarregarInformacoesAdicionais()
 
@@ -442,7 +443,7 @@ Public Class CupomFiscalSAT
 
         If Not String.IsNullOrWhiteSpace(_emissaoCFe.CpfCnpjDestinatario) _
             Or Not String.IsNullOrWhiteSpace(_emissaoCFe.NomeDestinatario) Then
-            If _emissaoCFe.CpfCnpjDestinatario.Replace(".", "").Replace("-", "").Replace("/", "").Length > 11 Then
+            If Not String.IsNullOrWhiteSpace(_emissaoCFe.CpfCnpjDestinatario) AndAlso _emissaoCFe.CpfCnpjDestinatario.Replace(".", "").Replace("-", "").Replace("/", "").Length > 11 Then
                 destinatario.CNPJ = limparCaracteresEspeciais(_emissaoCFe.CpfCnpjDestinatario)
             Else
                 destinatario.CPF = limparCaracteresEspeciais(_emissaoCFe.CpfCnpjDestinatario)
