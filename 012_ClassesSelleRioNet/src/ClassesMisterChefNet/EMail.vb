@@ -68,8 +68,11 @@ Public Class EMail
             Remetente = String.Empty
             Usuario = String.Empty
             Senha = String.Empty
+            EmailDestinatarioTestes = String.Empty
             Porta = 0
+            PortaHasValue = False
             SSL = False
+            SSLHasValue = False
             EnviarCopiaEmailParaCentral = False
         End If
 
