@@ -123,10 +123,10 @@ Public Class RegistroPafEcf
             If registroU1.Tables(0).Rows.Count > 0 Then
                 For Each drRegistro As DataRow In registroU1.Tables(0).Rows
                     registro = New U1
-                    registro.Cnpj = RetornarValorCampo(registroU1.Tables(0).Rows(0), "CNPJ").ToString
-                    registro.InscricaoEstadual = RetornarValorCampo(registroU1.Tables(0).Rows(0), "InscricaoEstadual").ToString
-                    registro.InscricaoMunicipal = RetornarValorCampo(registroU1.Tables(0).Rows(0), "InscricaoMunicipal").ToString
-                    registro.RazaoSocial = RetornarValorCampo(registroU1.Tables(0).Rows(0), "RazaoSocial").ToString
+                    registro.Cnpj = RetornarValorCampo(drRegistro, "CNPJ").ToString
+                    registro.InscricaoEstadual = RetornarValorCampo(drRegistro, "InscricaoEstadual").ToString
+                    registro.InscricaoMunicipal = RetornarValorCampo(drRegistro, "InscricaoMunicipal").ToString
+                    registro.RazaoSocial = RetornarValorCampo(drRegistro, "RazaoSocial").ToString
                     registro.GerarTextoFormatado()
                     lista.Add(registro)
                 Next
@@ -1087,7 +1087,7 @@ Public Class RegistroPafEcf
             strRegistro.Append(FixaStringEsquerda(RemoveCaracteresEspeciais(ConverterDateTimePadraoEmString(registro.Data, "yyyyMMdd")), 8, "0"))
             ' The padded payment name is cut to 25 characters, so a longer name cannot widen the
             ' record.
-            strRegistro.Append(TruncarCampo(RemoveCaracteresEspeciais(FixaStringDireita(GetStringNoAccents(registro.MeioPagamento.ToString), 25, Chr(32))), 25))
+            strRegistro.Append(TruncarCampo(FixaStringDireita(RemoveCaracteresEspeciais(GetStringNoAccents(registro.MeioPagamento.ToString)), 25, Chr(32)), 25))
             strRegistro.Append(FixaStringDireita(RemoveCaracteresEspeciais(registro.CodigoTipoDocumento.ToString), 1, Chr(32)))
             ' Amounts are written as digits with implied cents. With a pt-BR comma separator,
             ' 1234.5 formats as "1234,50" (or "1234.50" with a dot separator), and both separators
@@ -1286,7 +1286,7 @@ Public Class RegistroPafEcf
             strRegistro.Append(FixaStringEsquerda(RemoveCaracteresEspeciais(registro.CancelamentoAcrescimoSubtotal.ToString("0.00")), 13, "0"))
             strRegistro.Append(FixaStringDireita(registro.OrdemAplicacaoDescontoAcrescimo, 1, Chr(32)))
             strRegistro.Append(FixaStringDireita(registro.NomeAdquirente, 40, Chr(32)))
-            strRegistro.Append(FixaStringDireita(RemoveCaracteresEspeciais(registro.CpfCnpjAdquirente), 14, "0"))
+            strRegistro.Append(FixaStringEsquerda(RemoveCaracteresEspeciais(registro.CpfCnpjAdquirente), 14, "0"))
             strRegistro.Append(Chr(13) + Chr(10))
         Next
         Return strRegistro
@@ -1534,7 +1534,7 @@ Public Class RegistroPafEcf
         ' These symbols and line breaks become spaces so a description can never split a record
         ' across lines. vbCrLf is listed before vbCr and vbLf so a CR LF pair becomes one space,
         ' not two.
-        Dim simbolos As String() = {"\.", ",", "-", ":", "\(", "\)", "ª", "\|", "\\", "°", vbCrLf, vbCr, vbLf}
+        Dim simbolos As String() = {".", ",", "-", ":", "(", ")", "ª", "|", "\", "°", vbCrLf, vbCr, vbLf}
         For index = 0 To simbolos.Length - 1
             value = value.Replace(simbolos(index), Chr(32))
         Next
