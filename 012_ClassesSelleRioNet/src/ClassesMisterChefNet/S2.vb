@@ -154,7 +154,7 @@ Public Class S2
     ''' Método responsável por gerar uma linha de texto para o registro S2
     ''' </summary>
     Public Function GerarTextoFormatado() As String
-        Const FORMATO As String = "{0}{1:D14}{2,-20}{3}{4,-7}{5,-20}{6,-20}{7:D6}{8:D6}{9:D13}{10,-8}{11:D14}{12:D7}"
+        Const FORMATO As String = "{0}{1}{2}{3}{4}{5}{6}{7}{8}{9}"
 
         Return String.Format(FORMATO, _
                              TipoRegistro, _
