@@ -145,9 +145,9 @@ Public Class S3
                              HoraAbertura, _
                              CodigoProduto, _
                              Descricao, _
-                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(Quantidade.ToString)), _
+                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(Quantidade.ToString)).PadLeft(7, "0"c), _
                              Unidade, _
-                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorUnitario.ToString)) _
+                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorUnitario.ToString)).PadLeft(8, "0"c) _
                              )
     End Function
 End Class
