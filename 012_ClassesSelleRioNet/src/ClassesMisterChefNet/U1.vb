@@ -82,7 +82,7 @@ Public Class U1
         ' stored.
         Return String.Format(FORMATO, _
                              TipoRegistro, _
-                             Util.Texto.LimparTexto(Cnpj), _
+                             Util.Texto.LimparTexto(Cnpj).PadLeft(14, "0"c), _
                              Util.Texto.LimparTexto(InscricaoEstadual), _
                              Util.Texto.LimparTexto(InscricaoMunicipal), _
                              RazaoSocial)
