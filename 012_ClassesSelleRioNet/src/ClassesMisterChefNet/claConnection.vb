@@ -173,6 +173,7 @@ Namespace ClassesMisterChefNet
                     sqlConexao.Close()
                     sqlConexao.Dispose()
                     blnOpen = False
+                    blnTransectionOpen = False
                 End If
                 Return True
             Catch ex As Exception
@@ -254,7 +255,7 @@ Namespace ClassesMisterChefNet
 
         ''' <summary>
         ''' Returns Nothing when the connection or command cannot be created. On a query error the
-        ''' error is shown and the table is returned as filled so far.
+        ''' error is shown and Nothing is returned.
         ''' </summary>
         Public Function GetDataTable(SQL As String) As DataTable
             Dim datIni As Date
@@ -278,7 +279,7 @@ Namespace ClassesMisterChefNet
             Catch ex As Exception
                 clsGeral.cErro.GravaLogErro(ex, Me, "", True)
                 ClasseFuncoesGerais.GravaLog("Tempo:" & Date.Now().Subtract(datIni).ToString & ";Erro" & ex.Message.ToString, False, True)
-                Return Dt
+                Return Nothing
             End Try
         End Function
 
