@@ -62,11 +62,11 @@ Namespace ClassesMisterChefNet
 
                 ' A wrapped SqlException logs only its message and procedure. Any other exception
                 ' logs its full ToString.
-                If TypeOf ex.InnerException Is SqlException Then
+                If ex IsNot Nothing AndAlso TypeOf ex.InnerException Is SqlException Then
                     Dim sqlEx As SqlException = ex.InnerException
                     If Trim(sqlEx.Message) <> "" Then strMensagem += "MensagemSQL: " + sqlEx.Message + vbCrLf
                     If Trim(sqlEx.Procedure) <> "" Then strMensagem += "ProcedureSQL: " + sqlEx.Procedure + vbCrLf
-                Else
+                ElseIf ex IsNot Nothing Then
                     strMensagem += ex.ToString() + vbCrLf
                 End If
 
@@ -83,7 +83,7 @@ Namespace ClassesMisterChefNet
             Finally
                 If ExibeErro Then
                     ClasseFuncoesGerais.KeyBloqueado(False)
-                    MsgBox(TextoAdicional + Environment.NewLine + ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ps.ProcessName.Trim)
+                    MsgBox(TextoAdicional + Environment.NewLine + If(ex IsNot Nothing, ex.Message, ""), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ps.ProcessName.Trim)
                 End If
             End Try
         End Sub
