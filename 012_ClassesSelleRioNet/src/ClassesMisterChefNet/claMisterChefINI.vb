@@ -48,8 +48,9 @@ Public Class claMisterChefINI
                 'modifica o arquivo misterchefnet.ini caso o mesmo tenha sido encontrado com o stigma de desativado
                 ClasseFuncoesGerais.RestauraBackupArquivoIni()
             End If
+            Return True
         Catch ex As Exception
-
+            Return False
         End Try
     End Function
 
@@ -371,6 +372,7 @@ Public Class claMisterChefINI
     Private Sub GravaSeparadorTxt(ByVal Arquivo As String)
         Try
             Dim SeparadorTXT As String = Carrega_Arquivo_Valido(Arquivo)
+            If SeparadorTXT Is Nothing Then Exit Sub
             SeparadorTXT &= PulaLinhaImpressao
 
             'Grava Separador no arquivo
@@ -381,8 +383,8 @@ Public Class claMisterChefINI
     End Sub
 
     ''' <summary>
-    ''' Returns the full text of the file. If reading fails, it shows a message box and returns an
-    ''' empty string.
+    ''' Returns the full text of the file. If reading fails, it shows a message box and returns
+    ''' Nothing.
     ''' </summary>
     Private Function Carrega_Arquivo_Valido(ByVal Arquivo As String) As String
         Dim Ler As StreamReader
@@ -393,7 +395,7 @@ Public Class claMisterChefINI
             strArquivo = Ler.ReadToEnd()
 
         Catch ex As Exception
-            strArquivo = ""
+            strArquivo = Nothing
             MsgBox(ex.Message + " Carrega_Arquivo_Valido", MsgBoxStyle.Critical, "MisterChefNet")
         Finally
             If Not (Ler Is Nothing) Then
@@ -456,7 +458,7 @@ Public Class claMisterChefINI
         '======================================================
         'Tag GravaLogErro
         '======================================================
-        If Convert.ToDouble(ConfigFile.Ler("GERAL", "GravaLogErro", "", arqIni)) <> 1 Then
+        If Val(ConfigFile.Ler("GERAL", "GravaLogErro", "", arqIni)) <> 1 Then
             ConfigFile.Gravar("GERAL", "GravaLogErro", "1", arqIni)
             ' Rewrites the whole file to add a blank gap after the write.
             GravaSeparadorTxt(arqIni)
@@ -465,7 +467,7 @@ Public Class claMisterChefINI
         '======================================================
         'Tag GravaLogSql
         '======================================================
-        If Convert.ToDouble(ConfigFile.Ler("GERAL", "GravaLogSql", "", arqIni)) <> 1 Then
+        If Val(ConfigFile.Ler("GERAL", "GravaLogSql", "", arqIni)) <> 1 Then
             ConfigFile.Gravar("GERAL", "GravaLogSql", "1", arqIni)
             GravaSeparadorTxt(arqIni)
         End If
