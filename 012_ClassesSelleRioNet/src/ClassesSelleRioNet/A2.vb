@@ -84,7 +84,7 @@ Public Class A2
                                                     Util.Texto.LimparTexto(Data), _
                                                     MeioPagamento, _
                                                     CodigoTipoDocumento, _
-                                                    Util.Texto.LimparTexto(Util.Texto.FormataPreco(Valor.ToString()))})
+                                                    Util.Texto.LimparTexto(Util.Texto.FormataPreco(Valor.ToString())).PadLeft(12, "0"c)})
 
     End Function
 
