@@ -29,7 +29,7 @@ Public Class AuttarCommunicator
         SplitArray(arrayLinhas029, ultimoRegistro, arrayClienteAuttar, arrayEstabelecimentoAuttar)
         ' With no store part, the store copy reuses the customer lines, so both copies print the
         ' same text.
-        If (arrayEstabelecimentoAuttar Is Nothing Or arrayEstabelecimentoAuttar.Length = 0) Then arrayEstabelecimentoAuttar = arrayClienteAuttar
+        If (arrayEstabelecimentoAuttar Is Nothing OrElse arrayEstabelecimentoAuttar.Length = 0) Then arrayEstabelecimentoAuttar = arrayClienteAuttar
 
 
         Dim comprovanteVia As ComprovanteTEF
