@@ -102,7 +102,7 @@ Partial Public Class ClasseFuncoesGerais
       If Normal = Expandido Then
         Corpo = Corpo & Expandido & Util.Conversoes.Converters.Formata_Texto_Fixo(MontaNomeProducaoArquivoImpressao(arqName, PTProducao, Terminal) & Identifica_Conta, 40, 2) & Me.PulaLinhaImpressao
         If Not GlobaisSetores.SetorSelecionado Is Nothing AndAlso GlobaisSetores.SetorSelecionado.Setor.Trim <> "" Then
-          Corpo = Corpo & Expandido & Util.Conversoes.Converters.Formata_Texto_Fixo(GlobaisSetores.SetorSelecionado.Setor.Trim, 20, 2) & Me.PulaLinhaImpressao
+          Corpo = Corpo & Expandido & Util.Conversoes.Converters.Formata_Texto_Fixo(GlobaisSetores.SetorSelecionado.Setor.Trim, 40, 2) & Me.PulaLinhaImpressao
         End If
 
         ' A delivery that is not a new order is marked as a complement.
@@ -171,10 +171,10 @@ Partial Public Class ClasseFuncoesGerais
                     If Configuracoes.Config.Config_Cartao_Cadastro_Portaria = True And Configuracoes.Config.Config_Cartao_Imprimir_Nome_Cliente_Ponto_Produca Then
                         Try
                             ' If the lookup throws, the error is ignored and the Cliente line
-                            ' below still prints with whatever Retorno1 already held.
+                            ' below prints with an empty name.
                             ProcuraCampos1("Nome Cliente", StringConexao, "Execute Cadastro_Portaria_Seleciona_Infos_Cartao " & Util.Conversoes.Converters.Formata_Numerico_Dados(mEsa), False)
                         Catch ex As Exception
-
+                            Retorno1 = ""
                         End Try
                         ' "Cliente: " is 9 characters, so 31 more fill the 40-column line.
                         Corpo = Corpo & Expandido & "Cliente: " & Mid(Retorno1, 1, 31) & Me.PulaLinhaImpressao
