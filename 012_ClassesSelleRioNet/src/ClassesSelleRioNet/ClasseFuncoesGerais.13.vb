@@ -159,11 +159,12 @@ Partial Public Class ClasseFuncoesGerais
             ' returned.
             Try
 
-                Dim Conn_Banco As New SqlConnection(Config.ConexaoDadosLocal)
+                Using Conn_Banco As New SqlConnection(Config.ConexaoDadosLocal)
                 Dim Command_Banco = New SqlCommand(MontaInsertErro, Conn_Banco)
                 Command_Banco.Connection.Open()
                 Command_Banco.ExecuteNonQuery()
                 Command_Banco.Connection.Close()
+                End Using
 
             Catch ex As Exception
 
