@@ -141,6 +141,7 @@ Namespace ClassesMisterChefNet
                 SQL &= "                     AND Situação = 'MESA AGRUPADA'"
                 SQL &= "            )"
                 SQL &= "   AND m.Situação <> 'MESA AGRUPADA'"
+                SQL &= "   AND m.[Mesa] = " & C_numCampo(mesa, False)
                 SQL &= "   AND i.ContadorProdutos IS NULL"
                 SQL &= "         AND m.[Loja Cliente] = " & C_numCampo(ConfigLoja, False)
                 SQL &= "         AND ISNULL(m.GuidAdicional, CAST(CAST(0 AS BINARY) AS UNIQUEIDENTIFIER)) = " & Texto.banco(GuidAdicional, 0, False)
