@@ -329,7 +329,7 @@ Partial Public Class ClasseFuncoesGerais
 
         Dim builder As New StringBuilder
 
-        If Not FrmVenda = "Mesa Touch" Or Not FrmVenda = "Cartão Touch" Then
+        If Not FrmVenda = "Mesa Touch" AndAlso Not FrmVenda = "Cartão Touch" Then
 
             ' If several rows match the table and the delivery coupon, the first one's CPFCNPJ is
             ' returned.
