@@ -388,7 +388,7 @@ Sair:
                 'Verifica se existe um ponto após o outro
                 Indice = 0
                 Ponto = 0
-                If InStr(sEMail, "..") > InStr(sEMail, "@") Then
+                If InStr(InStr(sEMail, "@"), sEMail, "..") > 0 Then
                     ValidaEMail = False
                     MsgBox("O (" & Cont + 1 & "º) e-mail contém pontos consecutivos (..) após o arroba (@)!!!", MsgBoxStyle.Exclamation, ClassesSelleRioNet.Configuracoes.Config.paf_nome)
                     GoTo Sair6
