@@ -572,9 +572,9 @@ Partial Public Class ClasseFuncoesGerais
             'Acumulador Total
             INS &= "," & crtNumero(vlrTotal)
             'Acumulador Cortesia
-            INS &= "," & crtNumero("0")
+            INS &= "," & crtNumero(vlrCortesia)
             'Acumulador Pendura
-            INS &= "," & crtNumero("0")
+            INS &= "," & crtNumero(vlrPendura)
             'Loja
             INS &= "," & crtTexto(Loja)
             'Data Movimento
