@@ -99,14 +99,14 @@ Partial Public Class ClasseFuncoesGerais
                         ' These tables are read from the central server, not the local one.
                         strInsertMDB = "INSERT INTO [" & arqMDB & "]...[" & TableDestino & "] (" & varstrInsert & ") SELECT " & varstrInsert & " FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[" & TableLocal & "] WHERE [Nº Caixa] =" & Util.Conversoes.Converters.crtNumero(CxNumero) & " AND [Nº Fechamento]=" & Util.Conversoes.Converters.crtNumero(NumeroFechamento)
                     Case "ECF Item Log Local"
-                        If (String.IsNullOrWhiteSpace(strCampoIni) And IsDate(strCampoIni)) = False Then
+                        If (Not String.IsNullOrWhiteSpace(strCampoIni) And IsDate(strCampoIni)) Then
                             strInsertMDB = "INSERT INTO [" & arqMDB & "]...[" & TableDestino & "] (" & varstrInsert & ") SELECT " & varstrInsert & " FROM [" & Config.ServidorDadosLocal & "].[" & Config.BancoDadosLocal & "].dbo.[" & TableLocal & "] WHERE [Nº Caixa] =" & Util.Conversoes.Converters.crtNumero(CxNumero) & " AND [Data Movimento] > " & Util.Data.banco(strCampoIni, False)
                         Else
                             strInsertMDB = "INSERT INTO [" & arqMDB & "]...[" & TableDestino & "] (" & varstrInsert & ") SELECT " & varstrInsert & " FROM [" & Config.ServidorDadosLocal & "].[" & Config.BancoDadosLocal & "].dbo.[" & TableLocal & "] WHERE [Nº Caixa] =" & Util.Conversoes.Converters.crtNumero(CxNumero)
                         End If
 
                     Case "ECF Log Local"
-                        If (String.IsNullOrWhiteSpace(strCampoIni) And IsDate(strCampoIni)) = False Then
+                        If (Not String.IsNullOrWhiteSpace(strCampoIni) And IsDate(strCampoIni)) Then
                             strInsertMDB = "INSERT INTO [" & arqMDB & "]...[" & TableDestino & "] (" & varstrInsert & ") SELECT " & varstrInsert & " FROM [" & Config.ServidorDadosLocal & "].[" & Config.BancoDadosLocal & "].dbo.[" & TableLocal & "] WHERE [Nº Caixa] =" & Util.Conversoes.Converters.crtNumero(CxNumero) & " AND [Data Movimento] > " & Util.Data.banco(strCampoIni, False)
                         Else
                             strInsertMDB = "INSERT INTO [" & arqMDB & "]...[" & TableDestino & "] (" & varstrInsert & ") SELECT " & varstrInsert & " FROM [" & Config.ServidorDadosLocal & "].[" & Config.BancoDadosLocal & "].dbo.[" & TableLocal & "] WHERE [Nº Caixa] =" & Util.Conversoes.Converters.crtNumero(CxNumero)
