@@ -36,6 +36,8 @@ Partial Public Class ClasseFuncoesGerais
             TabelasCaixaInsertAC = True
         Catch Ex As Exception
             GravaLog("Tempo:" & Date.Now.Subtract(DtTempo).ToString & ";ERRO;ACCESS", False, True)
+            If cDados IsNot Nothing AndAlso Not cDados.IsClosed Then cDados.Close()
+            If connw IsNot Nothing Then connw.Close()
             Me.cErro.GravaLogErro(Ex, Me, "arqMDB: " & arqMDB & "/Comando: " & Comando, True)
         End Try
     End Function
@@ -53,6 +55,7 @@ Partial Public Class ClasseFuncoesGerais
         Dim DtTempo As Date
         Dim connw As OleDbConnection
         connw = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\ms\sellerionet\PDV\Dados\Fechamentos\" & arqMDB & ";Persist Security Info=False")
+        Try
         While dr.Read()
             For I = 0 To dr.FieldCount - 1
                 ' DBNull has its own type code and becomes NULL. Object values such as Guid go in
@@ -96,9 +99,11 @@ Partial Public Class ClasseFuncoesGerais
             linhainsert = ClasseFuncoesGerais.Nullo
             comInsert.Dispose()
         End While
+        Finally
         If connw.State = ConnectionState.Open Then
             connw.Close()
         End If
+        End Try
     End Sub
 
     ''' <summary>
@@ -124,6 +129,7 @@ Partial Public Class ClasseFuncoesGerais
             QueryExecuteAC = True
         Catch Ex As Exception
             GravaLog("Tempo:" & DateTime.Now.Subtract(DtTempo).ToString & ";ERRO;ACCESS", False, True)
+            If conex IsNot Nothing Then conex.Close()
             Me.cErro.GravaLogErro(Ex, Me, "arqMDB: " & arqMDB & "/Comando: " & Comando, True)
         End Try
     End Function
@@ -205,8 +211,8 @@ Partial Public Class ClasseFuncoesGerais
                 Exit Function
             End If
 
-            ' Triggers stay off while the rows are reloaded and are turned back on only after the
-            ' insert succeeds.
+            ' Triggers stay off while the rows are reloaded and are turned back on after the
+            ' insert, whether or not it succeeds.
             comandoSQL = "ALTER TABLE [" & TabelaDestino & "] DISABLE TRIGGER ALL"
 
             ClassesSelleRioNet.BancoDados.Util.DBUtil.QueryExecuteBD(ClassesSelleRioNet.Configuracoes.Config.ConexaoDadosLocal, comandoSQL, False, True, False)
@@ -226,6 +232,7 @@ Partial Public Class ClasseFuncoesGerais
                 TabelaOrigem & "] " & Condicao
 
             If Not InserirAtualizaRegistro(Configuracoes.Config.ConexaoDadosLocal, comandoSQL, False) Then
+                ClassesSelleRioNet.BancoDados.Util.DBUtil.QueryExecuteBD(ClassesSelleRioNet.Configuracoes.Config.ConexaoDadosLocal, "ALTER TABLE [" & TabelaDestino & "] ENABLE TRIGGER ALL", False, True, False)
                 InsereTabelaEmOutroServidor = False
                 Exit Function
             End If
@@ -287,6 +294,8 @@ Partial Public Class ClasseFuncoesGerais
         TabelasMovimentoInsert = False
         Dim Comandosql As String
         Dim tr As SqlTransaction
+        Dim conecta As SqlConnection
+        Dim cx As SqlConnection
         Try
 
             ' The connection strings are compared as text. When the source is the central
@@ -359,7 +368,6 @@ Partial Public Class ClasseFuncoesGerais
             ' an import.
             If Configuracoes.Config.Config_Caixa_Copia_Local Or EmImport Then
 
-                Dim conecta As SqlConnection
                 Dim comando As SqlCommand
 
                 Dim tabela As New DataTable
@@ -411,7 +419,6 @@ Partial Public Class ClasseFuncoesGerais
 
                     If dadosColunas IsNot Nothing Then
 
-                        Dim cx As SqlConnection
 
                         '#26668
                         cx = New SqlConnection(ClassesSelleRioNet.Configuracoes.Config.ConexaoDados)
@@ -501,6 +508,8 @@ Partial Public Class ClasseFuncoesGerais
             If tr IsNot Nothing Then
                 tr.Rollback()
             End If
+            If cx IsNot Nothing Then cx.Dispose()
+            If conecta IsNot Nothing Then conecta.Dispose()
 
 
             ' With tratarErro the error is shown and False is returned; otherwise the caller
