@@ -50,6 +50,7 @@ Namespace ClassesMisterChefNet
                 command.ExecuteNonQuery()
                 command.Connection.Close()
             Catch ex As Exception
+                command.Connection.Close()
             End Try
 
             SQL_Command = New SqlCommand("INSERT INTO Fotos([Código Cliente], Foto,Loja) VALUES (@Codigo,@Foto,@Loja)", cnn)
@@ -77,6 +78,7 @@ Namespace ClassesMisterChefNet
                 Call MontaMsgErro(ex.Message, True)
                 Call MontaInsertErro(ex.Message)
             End Try
+            ReadFiles.Close()
             Return retorno
         End Function
 
@@ -166,11 +168,15 @@ Namespace ClassesMisterChefNet
                             While dtr.Read
                                 If Not (IsDBNull(dtr("Código Produto"))) And Not (IsDBNull(dtr("Quantidade"))) And (Not IsDBNull(dtr("Preço"))) And (Not IsDBNull(dtr("Numero Sequencia"))) Then
                                     If TransferenciaInsertProduto(ConnR, OrigemNumero, NumeroDestino, dtr("Código Produto"), dtr("Quantidade"), dtr("Preço"), dtHora, Periodo, Usuario, Loja, True, dtCaixa, Caixa, dtr("Numero Sequencia"), WEB, UF, ConnL, dtr("Nome Produto"), False, guidVendaGravar) = False Then
+                                        dtr.Close()
+                                        cnn.Close()
                                         TransfereNumeroMC = False
                                         Exit Function
                                     End If
                                 End If
                             End While
+                            dtr.Close()
+                            cnn.Close()
                             ' Transfere_Mesa runs only after every item insert succeeded, and its
                             ' result becomes the return value.
                             If ClassesSelleRioNet.BancoDados.Util.DBUtil.QueryExecuteBD(ConnR, "Execute Transfere_Mesa " & Conversoes.Converters.crtNumero(OrigemNumero) & "," & Conversoes.Converters.crtNumero(NumeroDestino) & "," & Conversoes.Converters.crtTexto(UF) & "," & Conversoes.Converters.crtBooleano(comTempECF), False, True, False) = True Then
@@ -518,12 +524,12 @@ Namespace ClassesMisterChefNet
                     If ClassesSelleRioNet.BancoDados.Util.DBUtil.QueryExecuteBD(ConnL, Comand, False, True, False) = True Then
                         DescontoInsert = True
                     Else
-                        DescontoInsert = False
+                        Return False
                     End If
                 End If
 
-                ' When this block runs, its result is what the function returns, and the ordinary
-                ' insert's result above is discarded. If neither insert runs, the function returns
+                ' When this block runs, its result is what the function returns; a failed ordinary
+                ' insert above has already returned False. If neither insert runs, the function returns
                 ' False.
                 If ValorDescontoFidelidade > 0 And Not ehDescontoItem Then
                     ' The loyalty row falls back to the logged-in user when the account has no
