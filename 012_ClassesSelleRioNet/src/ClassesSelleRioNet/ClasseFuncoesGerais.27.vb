@@ -79,14 +79,13 @@ Partial Public Class ClasseFuncoesGerais
                                 End If
                             Else
                                 For x = 0 To Dados.Tables(0).Rows.Count - 1
-                                    If CupomDeliveryUpdate(StringConexao, Dados.Tables(0).Rows(x).Item("Cupom").ToString(), NumeroDestino, False) Then
-                                        EntregaVerificaF8 = True
-                                        Exit Function
-                                    Else
+                                    If CupomDeliveryUpdate(StringConexao, Dados.Tables(0).Rows(x).Item("Cupom").ToString(), NumeroDestino, False) = False Then
                                         EntregaVerificaF8 = False
                                         Exit Function
                                     End If
                                 Next
+                                EntregaVerificaF8 = True
+                                Exit Function
                             End If
                         Else
                             If Me.NumeroCancelaConta(StringConexaoL, StringConexao, NumeroOrigem, "CANCELAMENTO F8 ENTREGAS (COMPLETO)", Operador, ConfigLoja, CStr(Now()), Configuracoes.Config.ConfigDataCaixa, False, NumeroCaixa, "Entrega", True, Nothing, String.Empty, Cupom) Then
