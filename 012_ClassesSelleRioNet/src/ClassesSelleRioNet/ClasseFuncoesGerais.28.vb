@@ -371,10 +371,11 @@ Namespace ClassesMisterChefNet
 
                 acrescimoSomado = acrescimoSomado + (AcrescimoFracionado + C_decCampo(FormataPreco(prVenda * QTD)))
                 frac += QTD
-                ' A group closes only when the summed quantities equal exactly 1. Until then,
+                ' A group closes once the summed quantities come to 1 at two decimals, so
+                ' rounded parts such as three thirds of 0,333 (0,999) still close it. Until then,
                 ' every following fraction row keeps adding to the same group and the same
                 ' IdFracao.
-                If frac = 1 Then
+                If Math.Round(frac, 2) >= 1 Then
                     ' If the rounded parts of the group add up to less than this row's Preço, this
                     ' last row absorbs the gap, so the whole item is never charged below Preço.
                     If (acrescimoSomado < valorDecimal) Then
