@@ -43,7 +43,7 @@ Partial Public Class ClasseFuncoesGerais
                     ' This reads as "config enabled And row is a fraction". In that case the
                     ' stored counter is kept as is. Otherwise contadorAtual is added to it, e.g. 2
                     ' + 5 = 7.
-                    If Not (config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior = False OrElse rows.Item("1/3") = False) Then
+                    If Not (config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior = False OrElse IsDBNull(rows.Item("1/3")) OrElse rows.Item("1/3") = False) Then
                         contador = C_dblCampo(rows.Item("Contador Inteiros"))
                     Else
                         contador = C_dblCampo(rows.Item("Contador Inteiros")) + C_dblCampo(contadorAtual)
