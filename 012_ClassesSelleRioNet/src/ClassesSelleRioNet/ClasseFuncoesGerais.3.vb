@@ -19,9 +19,9 @@ Partial Public Class ClasseFuncoesGerais
     ''' </summary>
     Private Sub LerConfiguracoesFechamentoCaixa(ByVal ConexaoBD As String)
         Try
-            ' DS is declared as Object, so Tables, Rows and the column lookups are resolved only
-            ' at run time.
-            Using DS As Object = RetornaDataSet(ConexaoBD, "Execute Configuracoes_Fechamento_Caixa", False, True)
+            ' DS is declared as a DataSet, so the Using block can dispose it. The column lookups
+            ' are resolved only at run time.
+            Using DS As System.Data.DataSet = RetornaDataSet(ConexaoBD, "Execute Configuracoes_Fechamento_Caixa", False, True)
                 ' Only row 0 is read. Any further rows the procedure returns are ignored.
                 If DS.Tables(0).Rows.Count <> 0 Then
                     ' A NULL column is skipped rather than assigned, so the Config field keeps its
