@@ -153,7 +153,7 @@ Partial Public Class ClasseFuncoesGerais
                     TextoECF = Replace(TextoECF, "<e>", "\x1B!\x20")
                     TextoECF = Replace(TextoECF, "</e>", "\x1B!\x00")
 
-                    TextoECF = Replace(TextoECF, "</Gn>", "\x1B!\x00")
+                    TextoECF = Replace(TextoECF, "</Ge>", "\x1B!\x00")
                     TextoECF = Replace(TextoECF, "<n>", "\x1B!\x00")
                     TextoECF = Replace(TextoECF, "</n>", "")
                     TextoECF = Replace(TextoECF, "</Gn>", "")
@@ -311,6 +311,11 @@ Partial Public Class ClasseFuncoesGerais
 
             For i = i To j
 
+                Entrada = Nothing
+                Saida = Nothing
+                NumeroControle = Nothing
+                Cliente = Nothing
+
                 If Not (IsDBNull(rsTemp.Tables(0).Rows(i).Item("Entrada"))) Then
                     Entrada = CStr(rsTemp.Tables(0).Rows(i).Item("Entrada"))
                 End If
@@ -373,7 +378,7 @@ Partial Public Class ClasseFuncoesGerais
 
                 If TelaAssinadas Then
                     strUpdate += "," & Formata_Numerico_Dados(SelecionaSaldoContaCorrente(Cliente, Loja))
-                    Dim dt As DataTable = GetDataTable(Config.ConexaoDados, strUpdate, True)
+                    Dim dt As DataTable = GetDataTable(strConn, strUpdate, True)
                     If Not (IsDBNull(dt.Rows(0).Item("CONTROLE"))) Then
                         Controle = CStr(dt.Rows(0).Item("CONTROLE"))
                     End If
