@@ -223,21 +223,32 @@ Partial Public Class ClasseFuncoesGerais
             Dim cn As System.Data.sqlclient.sqlconnection
 
             fs = New System.IO.FileStream(CaminhoImagem, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
-            sr = New System.IO.StreamReader(fs)
-            cn = New System.Data.sqlclient.sqlconnection(Config.ConexaoDados)
-            cmd = New System.Data.sqlclient.sqlcommand("Update ImpressorasCodigos set Foto=@Foto Where [Modelo Impressora]=@Modelo", cn)
-            ' Sizes the array to the file length. For example, a 2048-byte file gives indices
-            ' 0-2047.
-            ReDim imgBytes(fs.Length - 1)
-            fs.Read(imgBytes, 0, fs.Length)
+            Try
+                sr = New System.IO.StreamReader(fs)
+                cn = New System.Data.sqlclient.sqlconnection(Config.ConexaoDados)
+                cmd = New System.Data.sqlclient.sqlcommand("Update ImpressorasCodigos set Foto=@Foto Where [Modelo Impressora]=@Modelo", cn)
+                ' Sizes the array to the file length. For example, a 2048-byte file gives indices
+                ' 0-2047.
+                ReDim imgBytes(fs.Length - 1)
+                fs.Read(imgBytes, 0, fs.Length)
 
-            cmd.Parameters.Add("@Modelo", System.Data.SqlDbType.VarChar, 255).Value = CodigoImpressora
-            ' Sizing the parameter to the file length keeps the image from being cut short.
-            cmd.Parameters.Add("@Foto", System.Data.SqlDbType.Binary, fs.Length).Value = imgBytes
+                cmd.Parameters.Add("@Modelo", System.Data.SqlDbType.VarChar, 255).Value = CodigoImpressora
+                ' Sizing the parameter to the file length keeps the image from being cut short.
+                cmd.Parameters.Add("@Foto", System.Data.SqlDbType.Binary, fs.Length).Value = imgBytes
 
-            cmd.Connection.open()
-            cmd.ExecuteNonQuery()
-            cmd.Connection.close()
+                cmd.Connection.open()
+                cmd.ExecuteNonQuery()
+                cmd.Connection.close()
+            Finally
+                If sr IsNot Nothing Then
+                    sr.Close()
+                Else
+                    fs.Close()
+                End If
+                If cn IsNot Nothing Then
+                    cn.Dispose()
+                End If
+            End Try
 
             SalvaImagemImpressora = True
 
