@@ -262,7 +262,7 @@ Partial Public Class ClasseFuncoesGerais
             STR_sintaxe += "," & STR
 
             'insert
-            If DBUtil.QueryExecuteBD(Config.ConexaoDados, STR_sintaxe, Web) Then
+            If DBUtil.QueryExecuteBD(Conn, STR_sintaxe, Web) Then
                 Resposta = True
             Else
                 Resposta = False
@@ -369,7 +369,7 @@ Partial Public Class ClasseFuncoesGerais
             STR_sintaxe += "," & C_boolCampo(Agente)
 
             'insert
-            If DBUtil.QueryExecuteBD(Config.ConexaoDados, STR_sintaxe, Web) Then
+            If DBUtil.QueryExecuteBD(Conn, STR_sintaxe, Web) Then
                 Resposta = True
             Else
                 Resposta = False
@@ -404,7 +404,7 @@ Partial Public Class ClasseFuncoesGerais
             sComandoSQL += "," & crtNumero(Loja)
 
 
-            If DBUtil.QueryExecuteBD(Config.ConexaoDados, sComandoSQL, Web) Then
+            If DBUtil.QueryExecuteBD(Conn, sComandoSQL, Web) Then
                 Resposta = True
             Else
                 Resposta = False
