@@ -216,9 +216,14 @@ Partial Public Class ClasseFuncoesGerais
                 If InStr(Texto, ",") > 0 Then
                     VARESTRUTURA = Replace(CDbl2(Texto).ToString("0.00"), ",", "")
                 End If
-                ' The value is formatted with the all-zero mask, so it comes out as a whole number
-                ' padded to Tamanho digits.
-                VARESTRUTURA = CDbl2(Texto).ToString(VARZERO)
+                ' A whole value is formatted with the all-zero mask, so it comes out as a whole
+                ' number padded to Tamanho digits; the cents of a value with decimals are padded
+                ' the same way, so 12,50 with Tamanho 10 gives "0000001250".
+                If VARESTRUTURA = "" Then
+                    VARESTRUTURA = CDbl2(Texto).ToString(VARZERO)
+                Else
+                    VARESTRUTURA = CDbl2(VARESTRUTURA).ToString(VARZERO)
+                End If
             End If
             ' A value with more digits than Tamanho fails here and returns "" after the message.
             If Len(VARESTRUTURA) = Tamanho Then
