@@ -109,7 +109,7 @@ ExitHandler:
             Dim i_produto As Integer
             Dim sai_produto As Boolean
             Dim sai_contador As Boolean
-            Dim VALOR_IMPOSTO_ICMS As Integer
+            Dim VALOR_IMPOSTO_ICMS As Decimal
 
             i_produto = 0
             sai_produto = False
@@ -242,7 +242,7 @@ ExitHandler:
                 Texto_impressao = Texto_impressao & Normal & " " & PulaLinhaImpressao
                 Texto_impressao = Texto_impressao & Normal & " " & PulaLinhaImpressao
 
-                Texto_impressao = Texto_impressao & Normal & Formata_Texto_Fixo(cidade, 21, 1) & Space(2) & Formata_Texto_Fixo(Space(2) & telefone, 16, 1) & Space(1) & Formata_Texto_Fixo(Space(1) & estado, 4, 1) & Formata_Texto_Fixo(Space(2) & inscricao_municipal, 22, 1) & Space(5) & Format(Now, "hh:mm") & PulaLinhaImpressao
+                Texto_impressao = Texto_impressao & Normal & Formata_Texto_Fixo(cidade, 21, 1) & Space(2) & Formata_Texto_Fixo(Space(2) & telefone, 16, 1) & Space(1) & Formata_Texto_Fixo(Space(1) & estado, 4, 1) & Formata_Texto_Fixo(Space(2) & inscricao_municipal, 22, 1) & Space(5) & Format(Now, "HH:mm") & PulaLinhaImpressao
                 Texto_impressao = Texto_impressao & Normal & " " & PulaLinhaImpressao
                 Texto_impressao = Texto_impressao & Normal & " " & PulaLinhaImpressao
                 Texto_impressao = Texto_impressao & Normal & " " & PulaLinhaImpressao
@@ -262,6 +262,7 @@ ExitHandler:
                 val_servico = "0,00"
 
                 total_produtos = 0
+                Linha_Primeira_Nota_Item = 0
 
                 For z = laco To DS_GRID.Tables(0).Rows.Count - 1
 
@@ -335,7 +336,7 @@ ExitHandler:
                             Val_bc = Formata_Texto_Fixo(Format(val_tot1, "0.00"), 9, 3)
 
                             val_SERV_TRIB_ICMS = Formata_Texto_Fixo(Format(CDbl2(val_SERV_TRIB_ICMS) + (DS_GRID.Tables(0).Rows(z)("Quantidade") * DS_GRID.Tables(0).Rows(z)("Preço")), "0.00"), 9, 3)
-                            val_ICMS = Formata_Texto_Fixo(val_SERV_TRIB_ICMS, 9, 3)
+                            If Devolucao Then val_ICMS = Formata_Texto_Fixo(val_SERV_TRIB_ICMS, 9, 3)
 
                         Case "F"
 
@@ -344,17 +345,16 @@ ExitHandler:
                             val_sub_tri = Formata_Texto_Fixo(Format(val_01, "0.00"), 9, 3)
 
                             val_SERV_TRIB_ICMS = Formata_Texto_Fixo(Format(CDbl2(val_SERV_TRIB_ICMS) + (DS_GRID.Tables(0).Rows(z)("Quantidade") * DS_GRID.Tables(0).Rows(z)("Preço")), "0.00"), 9, 3)
-                            val_ICMS = Formata_Texto_Fixo(val_SERV_TRIB_ICMS, 9, 3)
+                            If Devolucao Then val_ICMS = Formata_Texto_Fixo(val_SERV_TRIB_ICMS, 9, 3)
 
                         Case Else
 
                             val_SERV_TRIB_ICMS = Formata_Texto_Fixo(Format(CDbl2(val_SERV_TRIB_ICMS) + (DS_GRID.Tables(0).Rows(z)("Quantidade") * DS_GRID.Tables(0).Rows(z)("Preço")), "0.00"), 9, 3)
-                            val_ICMS = Formata_Texto_Fixo(val_SERV_TRIB_ICMS, 9, 3)
+                            If Devolucao Then val_ICMS = Formata_Texto_Fixo(val_SERV_TRIB_ICMS, 9, 3)
 
                     End Select
 
                     If Not Devolucao Then
-                        Linha_Primeira_Nota_Item = 0
 
                         If (Not IsDBNull(DS_GRID.Tables(0).Rows(z)("Quantidade"))) And (Not IsDBNull(DS_GRID.Tables(0).Rows(z)("Preço"))) Then
                             If Not ArmazenaMaiorPreco Then
