@@ -321,9 +321,9 @@ Partial Public Class ClasseFuncoesGerais
         Try
             GeradorNF = New System.Random
             _spdNFeDatasetX.SetCampo("cUF_B02=" & CodigoIBGE_UF(SiglaEstado)) 'BUSCA O CODIGO DO ESTADO
-            ' Next(99999999) yields 0 to 99999998, and ToString adds no leading zeros, so the code
-            ' may have fewer than eight digits.
-            _spdNFeDatasetX.SetCampo("cNF_B03=" & GeradorNF.Next(99999999).ToString()) 'GERA NUMERO ALEATÓRIO
+            ' Next(99999999) yields 0 to 99999998, and ToString pads it with leading zeros to
+            ' eight digits.
+            _spdNFeDatasetX.SetCampo("cNF_B03=" & GeradorNF.Next(99999999).ToString("00000000")) 'GERA NUMERO ALEATÓRIO
             _spdNFeDatasetX.SetCampo("indPag_B05=0")
             _spdNFeDatasetX.SetCampo("mod_B06=55")
 
