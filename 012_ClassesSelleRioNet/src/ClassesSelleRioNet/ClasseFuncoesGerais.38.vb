@@ -373,6 +373,7 @@ Partial Public Class ClasseFuncoesGerais
                             tipoHoraEntrada = Convert.ToString(ds.Tables(0).Rows(i).Item("Unidade"))
                         End If
 
+                        tributosAproximados = Nothing
                         If Not IsDBNull(ds.Tables(0).Rows(i).Item("ValorTributosFederais")) And
                            Not IsDBNull(ds.Tables(0).Rows(i).Item("ValorTributosEstaduais")) And
                            Not IsDBNull(ds.Tables(0).Rows(i).Item("ValorTributosMunicipais")) Then
@@ -405,6 +406,7 @@ Partial Public Class ClasseFuncoesGerais
                             NCM = Convert.ToString(ds.Tables(0).Rows(i).Item("COD_NCM"))
                         End If
 
+                        cod_cfop = ""
                         If Not IsDBNull(ds.Tables(0).Rows(i).Item("CFOP")) Then
                             cod_cfop = Convert.ToString(ds.Tables(0).Rows(i).Item("CFOP"))
                         End If
@@ -472,7 +474,7 @@ Partial Public Class ClasseFuncoesGerais
                                     " AND [Loja] = " & Numero.banco(loja, False)
                             Dim rsLoja As DataTable = GetDataTable(Config.ConexaoDados, str)
 
-                            If IsDBNull(rsLoja.Rows(0).Item("CodServicoAbrasf")) Or
+                            If IsDBNull(rsLoja.Rows(0).Item("CodServicoAbrasf")) OrElse
                                 String.IsNullOrWhiteSpace(CStr(rsLoja.Rows(0).Item("CodServicoAbrasf"))) Then
                                 MsgBox("A NF-e não será emitida, informar os dados de ISS no cadastro de produtos!",
                                            MsgBoxStyle.Exclamation, Config.paf_nome)
@@ -751,6 +753,10 @@ Partial Public Class ClasseFuncoesGerais
                             descontoServico = ""
                             valorComissao = ""
                             valorServico = servico
+                            If FrmVenda <> "PedidoVenda" AndAlso (String.IsNullOrEmpty(precoServico) OrElse CDbl2(precoServico) = 0) Then
+                                MsgBox("Produto " & codProdServico & " está com preço ZERO!", MsgBoxStyle.Exclamation, Config.paf_nome)
+                                Exit Function
+                            End If
                             ' The fee is sent as a quantity of the fee product: fee divided by its
                             ' unit price. For example, a fee of 10.00 with Preço Venda 1.00 gives
                             ' quantity 10.
