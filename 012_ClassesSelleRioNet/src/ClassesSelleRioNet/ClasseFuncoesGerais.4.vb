@@ -13,7 +13,7 @@ Partial Public Class ClasseFuncoesGerais
       Dim str As String
       ' The stored procedure must return its settings as the first table. A missing column raises
       ' an exception on lookup, and the Catch below handles it.
-      Dim myDatasetVendas As Object = RetornaDataSet(ConexaoBD, "Execute Configuracoes_Vendas_Seleciona", False, True)
+      Dim myDatasetVendas As System.Data.DataSet = RetornaDataSet(ConexaoBD, "Execute Configuracoes_Vendas_Seleciona", False, True)
 
       Using myDatasetVendas
 
