@@ -151,9 +151,11 @@ Partial Public Class ClasseFuncoesGerais
 				MontaMsgBox("Existem produtos com CFOP de entrada e saída para mesmo tipo de nota (" + texto + ")!", 3, Config.paf_nome)
 				Return False
 			Else
-				' If no CFOP was classified the list is empty; indexing it raises, and the Catch
-				' returns False.
-				TipoNotaReferencia = NotasReferencia(0)
+				' If rows exist but no CFOP was classified the list is empty; indexing it raises,
+				' and the Catch returns False.
+				If Ds_Nota.Tables(0).Rows.Count > 0 Then
+					TipoNotaReferencia = NotasReferencia(0)
+				End If
 			End If
 			' The electronic path runs only for CancelNFD "N". Any other value skips it, and the
 			' method still returns True without setting Retorno1.
@@ -217,9 +219,14 @@ Partial Public Class ClasseFuncoesGerais
 							Else
 								cst = CSTItem(Ds_Nota.Tables(0).Rows(i).Item("Tributo"))
 							End If
-							' These ST values are declared outside the row loop and change only
-							' when the row has a non-blank value. A row without them is logged
-							' with the last values read from an earlier row.
+							' These ST values are cleared for each row and change only when the
+							' row has a non-blank value. A row without them is logged with zero or
+							' empty values.
+							vl_BC_ICMSST_Entrada = 0
+							vl_ValorIcmsUnitario_Entrada = 0
+							vl_codigoFornecedorST = 0
+							str_nota_fiscal_entrada_ST = Nothing
+							str_serie_nota_fiscal_entrada_ST = Nothing
 							If IsDBNull(Ds_Nota.Tables(0).Rows(i).Item("BC_ICMSST_Entrada")) = False Then
 								If String.IsNullOrWhiteSpace(Ds_Nota.Tables(0).Rows(i).Item("BC_ICMSST_Entrada")) = False Then
 									vl_BC_ICMSST_Entrada = Convert.ToDecimal(Ds_Nota.Tables(0).Rows(i).Item("BC_ICMSST_Entrada"))
@@ -351,9 +358,9 @@ Partial Public Class ClasseFuncoesGerais
 					Dim str_ValorServicoUnit As String = Nothing
 					' AndAlso binds tighter than Or, so this reads: service value not zero, and
 					' either Retaguarda mode without freight billing or PED mode. And does not
-					' short-circuit, so in Retaguarda mode pedidoVendaConfig is always read here
-					' and must already be set, even though only the PedidoVenda path creates it.
-					If Util.Conversoes.Converters.CDbl2(Valor_Servico_NFD) <> 0 And (Config.MODO_SISTEMA = ModoSistema.Retaguarda AndAlso Not pedidoVendaConfig.CobrarTaxaEntregaComoFrete Or Config.MODO_SISTEMA = ModoSistema.PED) Then
+					' short-circuit, so in Retaguarda mode pedidoVendaConfig is always checked
+					' here; without a config the fee is not billed as freight.
+					If Util.Conversoes.Converters.CDbl2(Valor_Servico_NFD) <> 0 And (Config.MODO_SISTEMA = ModoSistema.Retaguarda AndAlso (pedidoVendaConfig Is Nothing OrElse Not pedidoVendaConfig.CobrarTaxaEntregaComoFrete) Or Config.MODO_SISTEMA = ModoSistema.PED) Then
 						Dim produto_Servico As String
 						If (FrmVenda = "Entrega" Or FrmVenda = "PedidoVenda") Then
 							produto_Servico = 997
@@ -740,6 +747,7 @@ LerProximo:
 				Expandido = Chr(27) & "0" + Chr(15)
 				' The time is taken once so every page shows the same time.
 				Dim horaEmissao As String = Now.ToShortTimeString
+				i = 0
 				For Laco As Integer = 1 To qtd_paginas
 
 					Dim Arquivo_Texto As String = MontaCabecalhoArquivoImpressao(ArquivoIni, Impressora, Terminal)
@@ -1164,9 +1172,9 @@ LerProximo:
 					Arquivo_Texto = Arquivo_Texto & Normal & Space(1) & Chr(13) + Chr(10)
 					Arquivo_Texto = Arquivo_Texto & Normal & Space(1) & Chr(13) + Chr(10)
 					If Devolucao = True Then
-						' A return prints asterisks on every page but the last, whether or not
-						' Avulsa mode is on.
-						If qtd_paginas <> Laco Then
+						' A return prints asterisks on every page but the last, unless Avulsa
+						' mode is on.
+						If qtd_paginas <> Laco And Config.Config_Geral_NFD_Avulsa = False Then
 							Arquivo_Texto = Arquivo_Texto & Normal & Util.Conversoes.Converters.crtTextoFixo("********", 14, 3) & Space(4) & Util.Conversoes.Converters.crtTextoFixo("********", 14, 3) & Space(4) & Util.Conversoes.Converters.crtTextoFixo("********", 14, 3) & Space(4) & Util.Conversoes.Converters.crtTextoFixo("********", 14, 3) & Space(4) & Util.Conversoes.Converters.crtTextoFixo("********", 14, 3) & Space(4) & Chr(13) + Chr(10)
 							Arquivo_Texto = Arquivo_Texto & Normal & Space(1) & Chr(13) + Chr(10)
 							Arquivo_Texto = Arquivo_Texto & Normal & Space(1) & Chr(13) + Chr(10)
@@ -1389,7 +1397,7 @@ LerProximo:
 								' This writes 0, 1 or 2 discount records. With both amounts, the
 								' first pass writes sócio torcedor and the second the other
 								' discount. With only one amount, it is written on the first pass.
-								' Only tipoNota 1 and 7 write them.
+								' Only tipoNota 1 and 7 write them, and only on the last page.
 								Dim qtdOutrosDesconto As Integer = 0
 								If PedidoDescontoOutros > 0 Or PedidoDescontoSocioTorcedor > 0 Then
 									qtdOutrosDesconto = 1
@@ -1398,7 +1406,7 @@ LerProximo:
 									qtdOutrosDesconto = 2
 								End If
 								For i = 1 To qtdOutrosDesconto
-									If tipoNota = 1 Or tipoNota = 7 Then
+									If (tipoNota = 1 Or tipoNota = 7) And qtd_paginas = Laco Then
 										If PedidoDescontoSocioTorcedor > 0 And i = 1 Then
 											If Not DescontoInsert(Config.ConexaoDadosLocal, Config.ConexaoDados, PedidoDescontoSocioTorcedor, vl_Valor_Total_Produtos, "", Config.ConfigPeriodo, Config.CupomPgto, Now, ConfigLoja, Config.ConfigDataCaixa, Config.CaixaNumero, False, "PEDIDO DE VENDA", False, "PEDIDO DE VENDA - SOCIO TORCEDOR", "", Nothing, "", Nothing, False) Then
 												Return False
@@ -1410,7 +1418,7 @@ LerProximo:
 										End If
 									End If
 								Next
-								If TaxaEntrega > 0 Then
+								If TaxaEntrega > 0 And qtd_paginas = Laco Then
 									If Not ComissaoPagamentoInsert(Config.ConexaoDadosLocal, TelaTP, Config.ConfigUsuarioCodigo, Now, Config.CupomPgto, TaxaEntrega, Config.ConfigUsuarioNome, False, "", False, Nothing, guidVendaGravar, False) Then
 										MsgBox("Erro ao gravar a taxa de entrega !", MsgBoxStyle.Critical, Config.paf_nome)
 										Return False
