@@ -272,10 +272,10 @@ Partial Public Class ClasseFuncoesGerais
                         sbLog.AppendLine("Else")
                         sbLog.AppendLine("    CalculaDIFF_CONSUMO += C_decCampo(ds.Tables(0).Rows(0)(""Valor Consumação Mulher""))")
                         sbLog.AppendLine("End If")
-                        If ds.Tables(0).Rows(0)("Homem") Then
-                            CalculaDIFF_CONSUMO += C_decCampo(ds.Tables(0).Rows(0)("Valor Consumação Homem"))
+                        If ds.Tables(0).Rows(x)("Homem") Then
+                            CalculaDIFF_CONSUMO += C_decCampo(ds.Tables(0).Rows(x)("Valor Consumação Homem"))
                         Else
-                            CalculaDIFF_CONSUMO += C_decCampo(ds.Tables(0).Rows(0)("Valor Consumação Mulher"))
+                            CalculaDIFF_CONSUMO += C_decCampo(ds.Tables(0).Rows(x)("Valor Consumação Mulher"))
                         End If
                         sbLog.AppendFormat("Valores: CalculaDIFF_CONSUMO == {0}", CalculaDIFF_CONSUMO).AppendLine()
                         GravarLogConsumacao(sbLog.ToString(), Not AtualizaGrade, False)
@@ -346,11 +346,9 @@ Partial Public Class ClasseFuncoesGerais
                     sbLog.AppendLine("End If")
                     sbLog.AppendLine("valorSubTotal += Convert.ToDecimal(FormataPreco(ds.Tables(0).Rows(x)(""Consumido"")))")
 
-                    ' In the individual branch this value is assigned, not added. With several
-                    ' uncounted rows, only the last one's Consumido is kept. The grouped branch
-                    ' adds them up instead.
+                    ' As in the grouped branch, the Consumido of every uncounted row is added up.
                     If Converters.CBool2(ds.Tables(0).Rows(x)("CobrarConsumacao")) = False Then
-                        valorProdutoSemConsumacao = Convert.ToDecimal(FormataPreco(ds.Tables(0).Rows(x)("Consumido")))
+                        valorProdutoSemConsumacao += Convert.ToDecimal(FormataPreco(ds.Tables(0).Rows(x)("Consumido")))
                     End If
 
                     ' The subtotal includes every row, whether its items count toward the minimum
@@ -404,10 +402,12 @@ Partial Public Class ClasseFuncoesGerais
                     sbLog.AppendFormat(" Valores: ds.Tables(0).Rows(0)(""Valor Consumação Mulher"") == {0}", ds.Tables(0).Rows(0)("Valor Consumação Mulher")).AppendLine()
                     ' This running sum only reaches the caller when semConsumacao is true. On the
                     ' other path, the later vlrMinimo - vlrTotal assignment overwrites it.
-                    If ds.Tables(0).Rows(0)("Homem") Then
-                        CalculaDIFF_CONSUMO += C_decCampo(ds.Tables(0).Rows(0)("Valor Consumação Homem"))
-                    Else
-                        CalculaDIFF_CONSUMO += C_decCampo(ds.Tables(0).Rows(0)("Valor Consumação Mulher"))
+                    If UltimoCartaoLido <> ds.Tables(0).Rows(x)("Cartão") Then
+                        If ds.Tables(0).Rows(x)("Homem") Then
+                            CalculaDIFF_CONSUMO += C_decCampo(ds.Tables(0).Rows(x)("Valor Consumação Homem"))
+                        Else
+                            CalculaDIFF_CONSUMO += C_decCampo(ds.Tables(0).Rows(x)("Valor Consumação Mulher"))
+                        End If
                     End If
                     sbLog.AppendFormat(" Valores: Depois CalculaDIFF_CONSUMO == {0}", CalculaDIFF_CONSUMO).AppendLine()
                     GravarLogConsumacao(sbLog.ToString(), Not AtualizaGrade, False)
