@@ -236,14 +236,20 @@ Partial Public Class ClasseFuncoesGerais
                             If IsNumeric(cartao.CartaoValor) AndAlso cartao.CartaoValor > 0 Then
                                 Dim nsuCartao As New StringBuilder()
                                 nsuCartao.AppendFormat("INSERT INTO [GECFCartoes]([NSU], [NomeCartao], [ValorCartao]) VALUES({0}, {1}, {2})", crtNumero(nsu), Util.Texto.banco(RetornaDescricaoFormaPagamentoECF(serieECFImpressora, cartao.CartaoNome), 3, False), crtNumero(cartao.CartaoValor))
-                                DBUtil.QueryExecuteBD(Conexao, nsuCartao.ToString(), Config.TemWEB, True, False)
+                                If Not DBUtil.QueryExecuteBD(Conexao, nsuCartao.ToString(), Config.TemWEB, True, False) Then
+                                    GravaBancoGECF = False
+                                    Exit Function
+                                End If
                             End If
                         Next
 
                     Else
 
                         Dim nsuCartao As String = String.Format("INSERT INTO [GECFCartoes]([NSU], [NomeCartao], [ValorCartao]) VALUES({0}, {1}, {2})", crtNumero(nsu), Util.Texto.banco(RetornaDescricaoFormaPagamentoECF(serieECFImpressora, nomeCartao), 3, False), C_numCampo(vlrCartao, False))
-                        DBUtil.QueryExecuteBD(Conexao, nsuCartao, Config.TemWEB, True, False)
+                        If Not DBUtil.QueryExecuteBD(Conexao, nsuCartao, Config.TemWEB, True, False) Then
+                            GravaBancoGECF = False
+                            Exit Function
+                        End If
 
                     End If
                 Case "0016"
@@ -304,6 +310,7 @@ Partial Public Class ClasseFuncoesGerais
             Return formaPagamentoECf
         Catch ex As Exception
             cErro.GravaLogErro(ex, Me, "", True)
+            Return "Cartao"
         End Try
     End Function
 
