@@ -77,11 +77,12 @@ Partial Public Class ClasseFuncoesGerais
             ' A controller built with only a service name targets the local machine. If the
             ' service is not installed, reading Status throws and the error is logged rather than
             ' raised.
-            Dim SCs As New ServiceController
+            Using SCs As New ServiceController
             SCs.ServiceName = "Sellerio - Monitoramento de envio das NFC-e"
             If SCs.Status <> ServiceProcess.ServiceControllerStatus.Running Then
                 SCs.Start()
             End If
+            End Using
         Catch ex As Exception
             cErro.GravaLogErro(ex, Nothing, "", False)
         End Try
@@ -89,11 +90,12 @@ Partial Public Class ClasseFuncoesGerais
 
     Public Function rodandoIntegracaoiRestaurante()
         Try
-            Dim SCs As New ServiceController
+            Using SCs As New ServiceController
             SCs.ServiceName = "Sellerio - Integração iRestaurante"
             If SCs.Status <> ServiceProcess.ServiceControllerStatus.Running Then
                 SCs.Start()
             End If
+            End Using
         Catch ex As Exception
             cErro.GravaLogErro(ex, Nothing, "", False)
         End Try
@@ -101,11 +103,12 @@ Partial Public Class ClasseFuncoesGerais
 
     Public Function rodandoPedidosOnline()
         Try
-            Dim SCs As New ServiceController
+            Using SCs As New ServiceController
             SCs.ServiceName = "Sellerio - Receptor de pedidos online"
             If SCs.Status <> ServiceProcess.ServiceControllerStatus.Running Then
                 SCs.Start()
             End If
+            End Using
         Catch ex As Exception
             cErro.GravaLogErro(ex, Nothing, "", False)
         End Try
