@@ -244,7 +244,8 @@ Partial Public Class ClasseFuncoesGerais
             sSQLECFLogItem &= "," & C_numCampo(arzLoja)
 
             'OBS.: Quando se tratar de venda NFC-e, deve ficar 0
-            If Config.MODO_SISTEMA = ModoSistema.NFCe Then
+            If Config.MODO_SISTEMA = ModoSistema.NFCe Or
+                Config.MODO_SISTEMA = ModoSistema.SAT Then
                 sSQLECFLogItem &= ",0"
             Else
                 sSQLECFLogItem &= "," & C_boolCampo(CupomFiscal)
@@ -354,7 +355,7 @@ Partial Public Class ClasseFuncoesGerais
             End If
 
             'Apaga informação exportada da tabela local
-            If Not QueryExecuteBD(StringConexaoL, "DELETE FROM [Mapa Resumo Local] WHERE [Nº Serie ECF] = " & crtTexto(numeroSerieECF) & " AND [CRZ] <> " & C_numCampo(crzUltimaZ), TemWEB, True, False) Then
+            If Not QueryExecuteBD(StringConexaoL, "DELETE FROM [Mapa Resumo Local] WHERE [Nº Caixa] = " & C_numCampo(NumeroCaixa) & " AND [Nº Serie ECF] = " & crtTexto(numeroSerieECF) & " AND [CRZ] <> " & C_numCampo(crzUltimaZ), TemWEB, True, False) Then
                 Return False
             End If
 
