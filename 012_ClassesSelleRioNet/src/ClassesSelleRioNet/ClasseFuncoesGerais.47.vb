@@ -114,7 +114,7 @@ Partial Public Class ClasseFuncoesGerais
                 comando = comandoDel
                 ' whereData is set only on this path. Elsewhere it stays Nothing and adds nothing
                 ' to the SELECT.
-                whereData = " WHERE [Data Atualização] > " & crtdtHora(data)
+                whereData = IIf(InStr(UCase(whereLoja), "WHERE") > 0, " AND ", " WHERE ") & "[Data Atualização] > " & crtdtHora(data)
             End If
         End If
 
