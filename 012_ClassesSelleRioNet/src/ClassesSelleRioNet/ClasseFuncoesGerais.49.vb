@@ -37,7 +37,7 @@ Partial Public Class ClasseFuncoesGerais
         ' This is the default result. The empty-result jumps and the Catch block both leave it
         ' False. It becomes True only on the fall-through paths below.
         CampoOptional2 = False
-        Dim DatahoraInicioScript As Date
+        Dim DatahoraInicioScript As Date = Now
         Try
             ' Both branches copy the same sixty slots with the same rules. A slot added to or
             ' removed from one branch must be changed in the other too, or the two modes return
@@ -741,6 +741,12 @@ ProcFecha:
             ' This has the same "Tempo:" format as the success entry, with ";ERRO" in place of
             ' ";OK", so both outcomes can be matched in the log.
             GravaLog("Tempo:" & Date.Now.Subtract(DatahoraInicioScript).ToString & ";ERRO", False, True)
+            If IsNothing(clsConnection) AndAlso Connection IsNot Nothing Then
+                If DataReader IsNot Nothing AndAlso DataReader.IsClosed = False Then
+                    DataReader.Close()
+                End If
+                Connection.Close()
+            End If
             ' Runs for every kind of failure, before any message box is shown.
             KeyBloqueado(False)
             ' Only a WebException gets the network message. SQL errors and unknown column names
