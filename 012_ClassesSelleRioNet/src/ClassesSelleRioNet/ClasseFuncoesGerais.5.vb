@@ -14,7 +14,7 @@ Partial Public Class ClasseFuncoesGerais
 
     Private Sub LerConfiguracoesFInanceiro(ByVal ConexaoBD As String)
         Try
-            Using ds As Object = RetornaDataSet(ConexaoBD, "Execute Configuracoes_Financeiro_Seleciona", False, True)
+            Using ds As System.Data.DataSet = RetornaDataSet(ConexaoBD, "Execute Configuracoes_Financeiro_Seleciona", False, True)
                 ' An empty result leaves the setting as it was.
                 If ds.Tables(0).Rows.Count <> 0 Then
                     ' Only the first row is read, and a null column leaves the previous setting
