@@ -114,7 +114,7 @@ Partial Public Class ClasseFuncoesGerais
 					ds.Dispose()
 				End If
 			Else
-				Dim conn As New SqlClient.SqlConnection(Conexao)
+				Using conn As New SqlClient.SqlConnection(Conexao)
 				Dim comm As New System.Data.SqlClient.SqlCommand(Comando, conn)
 				Dim reader As SqlClient.SqlDataReader
 				' 0 means no time limit, so the call waits as long as the server takes.
@@ -208,6 +208,7 @@ Partial Public Class ClasseFuncoesGerais
 				If conn.State = System.Data.ConnectionState.Open Then
 					conn.Close()
 				End If
+				End Using
 			End If
 		Catch eX As Exception
 			KeyBloqueado(False)
@@ -296,7 +297,9 @@ Partial Public Class ClasseFuncoesGerais
 		Catch ex
 			' This ERRO entry pairs with the "Tempo:...;OK" form written on success, so each
 			' logged command ends with one of the two.
-			GravaLog("Tempo:" & DateTime.Now.Subtract(ultimaExecucao).ToString & ";ERRO", False, True)
+			If ultimaExecucao <> DateTime.MinValue Then
+				GravaLog("Tempo:" & DateTime.Now.Subtract(ultimaExecucao).ToString & ";ERRO", False, True)
+			End If
 			KeyBloqueado(False)
 			If TypeOf ex Is System.Net.WebException Then
 				cErro.GravaLogErro(Ex, Me, "Comando: " & Comando, False)
@@ -305,6 +308,13 @@ Partial Public Class ClasseFuncoesGerais
 				End If
 			Else
 				cErro.GravaLogErro(Ex, Me, "Comando: " & Comando, mostrarMensagemErro)
+			End If
+		Finally
+			If reader IsNot Nothing AndAlso Not reader.IsClosed Then
+				reader.Close()
+			End If
+			If connString IsNot Nothing Then
+				connString.Dispose()
 			End If
 		End Try
 		Return Retorno
@@ -341,7 +351,7 @@ Partial Public Class ClasseFuncoesGerais
 					ds.Dispose()
 				End If
 			Else
-				Dim conn As New SqlClient.SqlConnection(Conexao)
+				Using conn As New SqlClient.SqlConnection(Conexao)
 				Dim comm As New System.Data.SqlClient.SqlCommand(Comando, conn)
 				Dim reader As SqlClient.SqlDataReader
 
@@ -371,6 +381,7 @@ Partial Public Class ClasseFuncoesGerais
                 If conn.State = System.Data.ConnectionState.Open Then
                     conn.Close()
                 End If
+                End Using
 
             End If
             Retorno = True
@@ -493,12 +504,21 @@ Partial Public Class ClasseFuncoesGerais
 			Retorno = True
 		Catch Ex As Exception
 			KeyBloqueado(False)
-			GravaLog("Tempo:" & DateTime.Now.Subtract(ultimaExecucao).ToString & ";ERRO", False, True)
+			If ultimaExecucao <> DateTime.MinValue Then
+				GravaLog("Tempo:" & DateTime.Now.Subtract(ultimaExecucao).ToString & ";ERRO", False, True)
+			End If
 			If TypeOf Ex Is System.Net.WebException Then
 				cErro.GravaLogErro(Ex, Me, "Comando: " & Comando, False)
 				MsgBox("Sem comunicação com o Web Service. Verifique as configurações da rede!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, paf_nome)
 			Else
 				cErro.GravaLogErro(Ex, Me, "Comando: " & Comando, True)
+			End If
+		Finally
+			If reader IsNot Nothing AndAlso Not reader.IsClosed Then
+				reader.Close()
+			End If
+			If connString IsNot Nothing Then
+				connString.Dispose()
 			End If
 		End Try
 		Return Retorno
