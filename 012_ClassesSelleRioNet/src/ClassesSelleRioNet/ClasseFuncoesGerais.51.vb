@@ -65,11 +65,12 @@ Partial Public Class ClasseFuncoesGerais
             Else
 
                 Dim comm As SqlCommand
-                Dim reader As SqlDataReader
+                Dim reader As SqlDataReader = Nothing
                 Dim con As New SqlConnection(Conexao)
                 comm = New SqlCommand(Comando, con)
                 ' Zero means the command waits indefinitely for the server.
                 comm.CommandTimeout = 0
+                Try
                 con.Open()
                 reader = comm.ExecuteReader
 
@@ -92,12 +93,14 @@ Partial Public Class ClasseFuncoesGerais
                     If Campo15 <> "" AndAlso Not IsDBNull(reader.Item(Campo15)) Then Retorno15 = reader(Campo15).ToString
                 End If
 
-                If reader.IsClosed = False Then
+                Finally
+                If reader IsNot Nothing AndAlso reader.IsClosed = False Then
                     reader.Close()
                 End If
                 If con.State = ConnectionState.Open Then
                     con.Close()
                 End If
+                End Try
             End If
 
             Retorno = True
