@@ -549,7 +549,7 @@ Partial Public Class ClasseFuncoesGerais
 
                         ' The first failed insert stops the loop and returns False. Rows already
                         ' sent to the monitor by earlier iterations are not undone here.
-                        If ScreenViewInsert(StringConnR, False, dsImp.Tables(0).Rows(iwResp)("Código Produto"), dsImp.Tables(0).Rows(iwResp)("Nome Produto"), dsImp.Tables(0).Rows(iwResp)("Quantidade"), dsImp.Tables(0).Rows(iwResp)("Observação"), balcaoCupom, 0, dsImp.Tables(0).Rows(iwResp)("Local Impressão"), False, mEsa, mesaEntrega, CupomEntrega, RetiradaBalcao, balcaoNome, dsImp.Tables(0).Rows(iwResp)("1/3"), dsImp.Tables(0).Rows(iwResp)("Contador Inteiros"), False, dsImp.Tables(0).Rows(iwResp)("GuidVenda").ToString()) = False Then
+                        If ScreenViewInsert(StringConnR, False, dsImp.Tables(0).Rows(iwResp)("Código Produto"), dsImp.Tables(0).Rows(iwResp)("Nome Produto"), dsImp.Tables(0).Rows(iwResp)("Quantidade"), dsImp.Tables(0).Rows(iwResp)("Observação"), balcaoCupom, 0, dsImp.Tables(0).Rows(iwResp)("Local Impressão"), False, mEsa, mesaEntrega, entregaCupom, RetiradaBalcao, balcaoNome, dsImp.Tables(0).Rows(iwResp)("1/3"), dsImp.Tables(0).Rows(iwResp)("Contador Inteiros"), False, dsImp.Tables(0).Rows(iwResp)("GuidVenda").ToString()) = False Then
                             ScreenViewImpresso = False
                             Exit Function
                         End If
