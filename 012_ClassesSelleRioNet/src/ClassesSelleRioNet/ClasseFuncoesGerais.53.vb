@@ -275,7 +275,7 @@ Partial Public Class ClasseFuncoesGerais
 
                 Next
 
-                ArqXmlLeListaAtributos = ObjLista
+                ArqXmlLeListaAtributos = Lista.Count
 
             Else
 
@@ -424,8 +424,8 @@ Partial Public Class ClasseFuncoesGerais
 
                             ' Atributo is compared against "name=value" of the attribute at
                             ' IndiceAtrib, for example "id=3".
-                            If Subnode.Name = CampoBusca And _
-                               Subnode.Attributes.Item(IndiceAtrib).Name & "=" & Subnode.Attributes.Item(IndiceAtrib).Value = Atributo And _
+                            If Subnode.Name = CampoBusca AndAlso Subnode.Attributes.Count > IndiceAtrib AndAlso _
+                               Subnode.Attributes.Item(IndiceAtrib).Name & "=" & Subnode.Attributes.Item(IndiceAtrib).Value = Atributo AndAlso _
                                Subnode.ChildNodes.Count = 1 And Subnode.FirstChild.Value <> "" Then
 
                                 If I1 < NItemPular Then
@@ -438,8 +438,8 @@ Partial Public Class ClasseFuncoesGerais
 
                                 End If
 
-                            ElseIf Subnode.Name = CampoBusca And _
-                                   Subnode.Attributes.Item(IndiceAtrib).Name & "=" & Subnode.Attributes.Item(IndiceAtrib).Value = Atributo And _
+                            ElseIf Subnode.Name = CampoBusca AndAlso Subnode.Attributes.Count > IndiceAtrib AndAlso _
+                                   Subnode.Attributes.Item(IndiceAtrib).Name & "=" & Subnode.Attributes.Item(IndiceAtrib).Value = Atributo AndAlso _
                                    Subnode.ChildNodes.Count > 0 And Subnode.FirstChild.Value = Nothing Then
 
                                 If I1 < NItemPular Then
