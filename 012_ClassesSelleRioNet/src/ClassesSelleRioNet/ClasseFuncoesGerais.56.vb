@@ -196,6 +196,7 @@ Partial Public Class ClasseFuncoesGerais
                 MsgBox("Erro ao validar atividades do importador")
             End If
             CopiaFLI_Inventario(FRM_pBar)
+            CopiaFLI = True
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
@@ -223,8 +224,8 @@ Partial Public Class ClasseFuncoesGerais
             Dim venda As String
             Dim cmdtext As String
 
-            ' Rows still flagged deletar=1 from an earlier step that stopped partway are picked up
-            ' by this select as well.
+            ' Sales rows still flagged deletar=1 from an earlier step that stopped partway are
+            ' picked up by this select as well.
             cmdtext = "Update [folha_Inventario_Local] SET deletar=1 Where venda > 0"
 
             Dim db As New Util.Banco(Config.ConexaoDados)
@@ -241,7 +242,7 @@ Partial Public Class ClasseFuncoesGerais
             cmdtext &= " FROM " & vbCrLf
             cmdtext &= "    [folha_Inventario_Local] " & vbCrLf
             cmdtext &= " WHERE " & vbCrLf
-            cmdtext &= "    deletar=1 " & vbCrLf
+            cmdtext &= "    deletar=1 AND venda > 0 " & vbCrLf
             cmdtext &= " GROUP BY " & vbCrLf
             cmdtext &= "    codigo_produto, " & vbCrLf
             cmdtext &= "    data, " & vbCrLf
@@ -274,7 +275,7 @@ Partial Public Class ClasseFuncoesGerais
                     cmdtext &= "    codigo_produto= " & Util.Numero.banco(codigo_Produto) & " AND "
                     cmdtext &= "    data= " & Util.Data.banco(Data) & " AND "
                     cmdtext &= "    loja= " & Util.Numero.banco(loja) & " AND "
-                    cmdtext &= "    deletar=1"
+                    cmdtext &= "    deletar=1 AND venda > 0"
 
                     db = New Util.Banco(Config.ConexaoDados)
                     db.execute(cmdtext)
@@ -326,7 +327,7 @@ Partial Public Class ClasseFuncoesGerais
             cmdtext &= " FROM " & vbCrLf
             cmdtext &= "    [folha_Inventario_Local] " & vbCrLf
             cmdtext &= " WHERE " & vbCrLf
-            cmdtext &= "    deletar=1 " & vbCrLf
+            cmdtext &= "    deletar=1 AND Entrada > 0 " & vbCrLf
             cmdtext &= " GROUP BY " & vbCrLf
             cmdtext &= "    codigo_produto, " & vbCrLf
             cmdtext &= "    data, " & vbCrLf
@@ -360,7 +361,7 @@ Partial Public Class ClasseFuncoesGerais
                     ' The delete also matches Custo, so each group removes only the rows it
                     ' posted.
                     cmdtext &= "    Custo= " & Util.Numero.banco(Custo) & " AND "
-                    cmdtext &= "    deletar=1 "
+                    cmdtext &= "    deletar=1 AND Entrada > 0 "
                     db = New Util.Banco(Config.ConexaoDados)
                     db.execute(cmdtext)
                     If ((i + 1) / dr.Tables(0).Rows.Count) * 100 <= 100 Then
