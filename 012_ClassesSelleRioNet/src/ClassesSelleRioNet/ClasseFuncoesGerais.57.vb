@@ -472,6 +472,7 @@ Partial Public Class ClasseFuncoesGerais
                     End If
 
                 Next
+                CopiaFLI_Antigo = True
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
