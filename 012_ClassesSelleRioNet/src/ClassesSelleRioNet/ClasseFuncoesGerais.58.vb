@@ -40,6 +40,7 @@ Partial Public Class ClasseFuncoesGerais
             ' Abre a conexão
 
             oTerminalServer.Open()
+            Try
 
             ' Conta as conexões RDP-TCP
 
@@ -55,11 +56,13 @@ Partial Public Class ClasseFuncoesGerais
 
             Next
 
+            Finally
             ' Fecha a conexão
 
             oTerminalServer.Close()
 
             oTerminalServer.Dispose()
+            End Try
 
             Return counter
         Catch ex As Exception
@@ -117,12 +120,13 @@ Partial Public Class ClasseFuncoesGerais
                 If statusInventario = 0 Then
                     Return True
                 ElseIf statusInventario = 1 Then
-                    ' Blocks the calling thread, re-reading the status once per second. It returns
-                    ' only after the status is neither 1 nor 2.
-                    While statusInventario = 1 Or statusInventario = 2
+                    ' Blocks the calling thread, re-reading the status once per second. It leaves
+                    ' the wait once the status is no longer 1; a failed run (status 2) is resumed.
+                    While statusInventario = 1
                         DataUltimoInventarioSPED = UltimoDataInventarioSPED(statusInventario)
                         Threading.Thread.Sleep(1000)
                     End While
+                    If statusInventario = 2 Then Return VerificaInventarioSPED()
                     Return True
                 ElseIf statusInventario = 2 Then
                     retorno = RealizaInventarioSPED(data_SPED_comparar, "S")
@@ -402,9 +406,10 @@ Partial Public Class ClasseFuncoesGerais
         ' The destination file was already deleted before the source check. A missing source
         ' therefore returns False and leaves no destination file.
         Dim Origem As New System.IO.StreamReader(Arq1)
-        Dim Destino As New System.IO.StreamWriter(Arq2)
+        Dim Destino As System.IO.StreamWriter = Nothing
 
         Try
+            Destino = New System.IO.StreamWriter(Arq2)
             '//// LAÇO DE LEITURA E GRAVAÇAO ///
             Do
                 'LE A LINHA 
@@ -420,7 +425,7 @@ Partial Public Class ClasseFuncoesGerais
                 ' Condicao is the text searched, so a line is kept when its field appears anywhere
                 ' inside Condicao. With Condicao "01;02" a field "02" is kept. An empty Condicao
                 ' makes InStr return 0, so no line is written.
-                If InStr(Condicao, Lido) <> 0 And Trim(Linha) <> "" Then
+                If InStr(Condicao, Lido) <> 0 And Trim(Linha) <> "" And Lido <> "" Then
                     'GRAVA A LINHA 
                     Destino.WriteLine(Linha)
                 End If
