@@ -16,7 +16,7 @@ Partial Public Class ClasseFuncoesGerais
             ' looked up by its exact name, including spaces and accents. A renamed or missing
             ' column throws, so that setting and every setting read after it keep their previous
             ' values.
-            Using tbl As Object = RetornaDataSet(ConexaoBD, "Execute Configuracoes_Controles_Seleciona", False, True)
+            Using tbl As System.Data.DataSet = RetornaDataSet(ConexaoBD, "Execute Configuracoes_Controles_Seleciona", False, True)
                 ' When the procedure returns no rows, no Config value is touched and each keeps
                 ' whatever it held before this call.
                 If tbl.Tables(0).Rows.Count <> 0 Then
