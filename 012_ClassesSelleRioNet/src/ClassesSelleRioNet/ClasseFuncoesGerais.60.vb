@@ -184,24 +184,24 @@ Partial Public Class ClasseFuncoesGerais
                                 ' An end hour before the start hour means the window crosses
                                 ' midnight. For 22:00 to 02:00: at 23:30 it spans today 22:00 to
                                 ' tomorrow 02:00, and at 01:00 it spans yesterday 22:00 to today
-                                ' 02:00. The dates come from Date.Today for every origem.
+                                ' 02:00. The dates come from the checked date (dataAtual) for every origem.
                                 If CDate(HoraFinal) < CDate(HoraInicio) Then
                                     If CDate(horaAtual) <= CDate("23:59") And CDate(horaAtual) > CDate(HoraInicio) Then
-                                        HoraInicio = CStr(Date.Today) & " " & CStr(HoraInicio)
-                                        HoraFinal = CStr(DateAdd(DateInterval.Day, 1, Date.Today)) & " " & CStr(HoraFinal)
+                                        HoraInicio = CStr(CDate(dataAtual).Date) & " " & CStr(HoraInicio)
+                                        HoraFinal = CStr(DateAdd(DateInterval.Day, 1, CDate(dataAtual).Date)) & " " & CStr(HoraFinal)
                                     ElseIf CDate(horaAtual) >= CDate("00:00") And CDate(horaAtual) < CDate(HoraFinal) Then
-                                        HoraInicio = CStr(DateAdd(DateInterval.Day, -1, Date.Today)) & " " & CStr(HoraInicio)
-                                        HoraFinal = CStr(Date.Today) & " " & CStr(HoraFinal)
+                                        HoraInicio = CStr(DateAdd(DateInterval.Day, -1, CDate(dataAtual).Date)) & " " & CStr(HoraInicio)
+                                        HoraFinal = CStr(CDate(dataAtual).Date) & " " & CStr(HoraFinal)
                                     Else
-                                        HoraInicio = CStr(Date.Today) & " " & CStr(HoraInicio)
-                                        HoraFinal = CStr(Date.Today) & " " & CStr(HoraFinal)
+                                        HoraInicio = CStr(CDate(dataAtual).Date) & " " & CStr(HoraInicio)
+                                        HoraFinal = CStr(CDate(dataAtual).Date) & " " & CStr(HoraFinal)
                                     End If
                                 Else
-                                    HoraInicio = CStr(Date.Today) & " " & CStr(HoraInicio)
-                                    HoraFinal = CStr(Date.Today) & " " & CStr(HoraFinal)
+                                    HoraInicio = CStr(CDate(dataAtual).Date) & " " & CStr(HoraInicio)
+                                    HoraFinal = CStr(CDate(dataAtual).Date) & " " & CStr(HoraFinal)
                                 End If
 
-                                If DataAtual_ >= HoraInicio And (DataAtual_ <= HoraFinal) Then
+                                If CDate(DataAtual_) >= CDate(HoraInicio) And (CDate(DataAtual_) <= CDate(HoraFinal)) Then
                                     retorno = True
                                 Else
                                     retorno = False
