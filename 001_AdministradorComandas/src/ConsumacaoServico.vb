@@ -413,7 +413,7 @@ Module ConsumacaoServico
                                     End If
 
                                     InteiroAtual = TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Contador Inteiros")
-                                    If Not TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Adicional") Then
+                                    If IsDBNull(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Adicional")) OrElse Not CBool(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Adicional")) Then
                                         IdFracao = CDbl(C_dblCampo(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("ID_FRACAO")))
                                     End If
 
