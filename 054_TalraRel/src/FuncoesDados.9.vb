@@ -144,7 +144,7 @@ Partial Public Module FuncoesDados
                                 ' Add-on rows leave idFracao as it was, so an add-on between
                                 ' fractions does not change which run the next row is compared
                                 ' with.
-                                If Not _DRConsulta("Adicional") Then idFracao = C_dblCampo(_DRConsulta("ID_FRACAO"))
+                                If IsDBNull(_DRConsulta("Adicional")) OrElse Not CBool(_DRConsulta("Adicional")) Then idFracao = C_dblCampo(_DRConsulta("ID_FRACAO"))
                             End If
                         End If
                     End If
@@ -269,7 +269,7 @@ Partial Public Module FuncoesDados
 
                                         If IsDBNull(dst.Tables(0).Rows(I)("Cobrar Consumação")) = False And OperacaoFRM = "Cartão" And Config.Config_Cartao_Cobrar_Consumacao = True And cobrarServico = True Then
                                             If dst.Tables(0).Rows(I)("Cobrar Consumação") = False Then
-                                                totalServicoSemConsumacao = Convert.ToDecimal(totalServicoSemConsumacao) + (Convert.ToDecimal(dst.Tables(0).Rows(I)("Preço")) - desconto) - (IIf(desconto > 0, 0, Convert.ToDecimal(dst.Tables(0).Rows(I)("Quantidade")) * Convert.ToDecimal(dst.Tables(0).Rows(I)("Valor Desconto"))) + descontoServico)
+                                                totalServicoSemConsumacao = Convert.ToDecimal(totalServicoSemConsumacao) + (Convert.ToDecimal(dst.Tables(0).Rows(I)("Quantidade")) * Convert.ToDecimal(dst.Tables(0).Rows(I)("Preço")) - desconto) - (IIf(desconto > 0, 0, Convert.ToDecimal(dst.Tables(0).Rows(I)("Quantidade")) * Convert.ToDecimal(dst.Tables(0).Rows(I)("Valor Desconto"))) + descontoServico)
                                             Else
                                                 totalServicoComConsumacao = totalServicoComConsumacao + ((Convert.ToDecimal(dst.Tables(0).Rows(I)("Quantidade")) * Convert.ToDecimal(dst.Tables(0).Rows(I)("Preço")) - desconto) - (IIf(desconto > 0, 0, Convert.ToDecimal(dst.Tables(0).Rows(I)("Quantidade")) * Convert.ToDecimal(dst.Tables(0).Rows(I)("Valor Desconto"))) + descontoServico))
                                             End If
@@ -278,7 +278,7 @@ Partial Public Module FuncoesDados
                                     Servico_Integer = dst.Tables(0).Rows(I)("Contador Inteiros")
                                     ' As in the subtotal pass, add-on rows keep the previous
                                     ' ID_FRACAO.
-                                    If Not dst.Tables(0).Rows(I)("Adicional") Then idFracao = C_dblCampo(dst.Tables(0).Rows(I)("ID_FRACAO"))
+                                    If IsDBNull(dst.Tables(0).Rows(I)("Adicional")) OrElse Not CBool(dst.Tables(0).Rows(I)("Adicional")) Then idFracao = C_dblCampo(dst.Tables(0).Rows(I)("ID_FRACAO"))
                                 End If
                             End If
                         End If
@@ -388,7 +388,7 @@ Partial Public Module FuncoesDados
                         Next
                         'coloquei a consumação porque se for menor vai valer apenas a consumação int ceconm =20, suma coonsum 20
                         'caso contrario somconsum2=1 suma consumacao 15
-                        If dtSomaValoresConsumacao.Rows.Count > 0 AndAlso ((somaConsuamacao1 + somaConsumacao2) > 0 And (somaConsuamacao1 <= valorServico)) Then
+                        If dtSomaValoresConsumacao.Rows.Count > 0 AndAlso ((somaConsuamacao1 + somaConsumacao2) > 0 And (somaConsuamacao1 <= valorServico) And valorServico > 0) Then
                             ArmazenaServicoFuncao = valorServico
                         End If
 
