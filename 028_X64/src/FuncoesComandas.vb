@@ -85,7 +85,7 @@ Module FuncoesComandas
     Public Licenca_Promo As Boolean
     Public Licenca_VersaoLiberada As String
     Public Licenca_Revenda As Boolean
-    Declare Function GetWindow Lib "user32" (ByVal hwnd As Integer, ByVal wCmd As Short) As Short
+    Declare Function GetWindow Lib "user32" (ByVal hwnd As Integer, ByVal wCmd As Short) As Integer
     Declare Function GetWindowText Lib "user32" Alias "GetWindowTextA" (ByVal hwnd As Integer, ByVal lpString As String, ByVal cch As Integer) As Integer
     Declare Function GetWindowTextLength Lib "user32" Alias "GetWindowTextLengthA" (ByVal hwnd As Integer) As Integer
     Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Int32)

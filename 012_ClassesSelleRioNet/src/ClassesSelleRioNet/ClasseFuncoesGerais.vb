@@ -193,7 +193,7 @@ Partial Public Class ClasseFuncoesGerais
     Public Declare Sub Sleep Lib "Kernel32" (ByVal dwMilliseconds As Integer)
     Public Declare Function GetSystemDirectory Lib "Kernel32" Alias "GetSystemDirectoryA" (ByVal lpBuffer As String, ByVal nSize As Long) As Long
     Public Declare Function KeyBloqueado Lib "user32.dll" Alias "BlockInput" (Optional ByVal Blk As Boolean = False) As Boolean
-    Public Declare Function GetWindow Lib "user32" (ByVal hwnd As Integer, ByVal wCmd As Short) As Short
+    Public Declare Function GetWindow Lib "user32" (ByVal hwnd As Integer, ByVal wCmd As Short) As Integer
     Public Declare Function GetWindowText Lib "user32" Alias "GetWindowTextA" (ByVal hwnd As Integer, ByVal lpString As String, ByVal cch As Integer) As Integer
     Public Declare Function GetWindowTextLength Lib "user32" Alias "GetWindowTextLengthA" (ByVal hwnd As Integer) As Integer
     Public Declare Function GetActiveWindow Lib "user32" () As Short
