@@ -178,6 +178,31 @@ Public Class ComandasTests
         End Try
     End Sub
 
+    ' A table's bill with a half-and-half pizza whose rows leave [Adicional] unset, fractions
+    ' charged at the higher price: the bill is closed and no error box stops the administrator
+    <Fact>
+    Public Sub ContaComFracoesSemAdicionalFechaSemErro()
+        Configura()
+        Dim comCls = CType(Modulo.GetField("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
+        comCls.ComPrint = False
+        Dim precoMaior = Configuracoes.Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior
+        Configuracoes.Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior = True
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [1/3], [ID_FRACAO], [Adicional], [Cobrar Serviço], [Data/Hora], [descontoSocioTorcedor], [Valor Desconto]) VALUES " &
+                          "(" & Mesa & ", 1, '301', 'PIZZA CALABRESA', 0.5, 40, 1, 1, 1, NULL, 1, GETDATE(), 0, 0), (" & Mesa & ", 1, '302', 'PIZZA MUSSARELA', 0.5, 30, 1, 1, 1, NULL, 1, GETDATE(), 0, 0)")
+        Try
+            Dim resposta As String = ""
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() resposta = Solicita("Conta7.txt", "7" & vbCrLf & "1" & vbCrLf & "MESA" & vbCrLf & Mesa & vbCrLf & "2" & vbCrLf & "2" & vbCrLf & "0" & vbCrLf & "0" & vbCrLf & "" & vbCrLf & "False" & vbCrLf & "0"))
+            Assert.True(resposta.StartsWith("1"), resposta)
+            Assert.Empty(mensagens)
+        Finally
+            Configuracoes.Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior = precoMaior
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+        End Try
+    End Sub
+
     ' A handheld asks for a GUID, then registers with it; a second handheld past the
     ' pocket licence count (Licenca_Pocket = 1) is refused
     <Fact>
