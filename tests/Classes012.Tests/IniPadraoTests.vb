@@ -28,4 +28,21 @@ Public Class IniPadraoTests
         End Try
     End Sub
 
+    ' The entry point the launchers call writes the default file where there is none and says so;
+    ' the barcode printer's section holds its Destaque
+    <Fact>
+    Public Sub CriaMisterConfigGravaDestaqueDaImpressoraDeCodigoDeBarras()
+        Ambiente.Prepara()
+        Const Ini As String = "C:/Ms/MisterChefNet/Misterchefnet.ini"
+        File.Move(Ini, Ini & ".teste")
+        Try
+            Assert.True(New AtualizaCardapioUtil.claMisterChefINI().CriaMisterConfig())
+            Dim secao = File.ReadAllText(Ini).Split({"[IMPRESSORA CODIGO BARRAS]"}, StringSplitOptions.None)(1).Split("["c)(0)
+            Assert.Contains("Destaque=1", secao)
+        Finally
+            File.Delete(Ini)
+            File.Move(Ini & ".teste", Ini)
+        End Try
+    End Sub
+
 End Class
