@@ -587,6 +587,7 @@ Module Gerenciador_Impressao
                             Mensagem = Verifica_Status_Porta(Ferramenta, Porta, lblModelo.Text)
                             If Mensagem <> "" Then
                                 Imprime_Arquivo = False
+                                Ferramenta.Close()
                                 BarraProgresso.Visible = False
                                 Exit Function
                             End If
