@@ -749,7 +749,7 @@ Colocar_Retorno:
                 Dim Le_Linha As String = ""
                 While CampoAlteracao <= 1000
                     Le_Linha = SR.ReadLine
-                    If Le_Linha = "" Then
+                    If Le_Linha Is Nothing Then
                         Exit While
                     End If
                     If Left(Le_Linha, 3) = "999" Then
