@@ -57,7 +57,7 @@ Partial Public Class Frm_Ajusta_BD
                     ' list is still forced to NOT NULL, because SQL Server rejects nullable
                     ' primary key columns.
                     If Not UCase(il) = "" And UCase(gdvOriginal_C.GetRowCellDisplayText(row, "COLUMN_NAME")) = UCase(il) Or _
-                            (Not UCase(PrimarykeyMake) = "" And InStr(UCase(PrimarykeyMake), UCase(gdvOriginal_C.GetRowCellDisplayText(row, "COLUMN_NAME"))) > 0) Then
+                            (Not UCase(PrimarykeyMake) = "" And UCase(PrimarykeyMake) = UCase(gdvOriginal_C.GetRowCellDisplayText(row, "COLUMN_NAME"))) Then
                         If Not applydefaultValue And Not inIdentity Then
                             portype = UCase(gdvOriginal_C.GetRowCellDisplayText(row, "DATA_TYPE"))
                             If portype = "NVARCHAR" Or portype = "CHAR" Or portype = "VARCHAR" Or portype = "TEXT" Then
@@ -193,7 +193,7 @@ Partial Public Class Frm_Ajusta_BD
                         ' pkeyN is only filled once a BIGINT, INT or NUMERIC column has been seen,
                         ' so earlier nullable columns are matched against the primary key list
                         ' alone.
-                        If (Not PrimarykeyMake = "" And InStr(UCase(PrimarykeyMake), UCase(gdvOriginal_C.GetRowCellDisplayText(i, "COLUMN_NAME"))) > 0) Or (Not UCase(pkeyN) = "" And _
+                        If (Not PrimarykeyMake = "" And UCase(PrimarykeyMake) = UCase(gdvOriginal_C.GetRowCellDisplayText(i, "COLUMN_NAME"))) Or (Not UCase(pkeyN) = "" And _
                                       UCase(gdvOriginal_C.GetRowCellDisplayText(i, "COLUMN_NAME")) = UCase(pkeyN)) Then
                             If Not applydefaultValue And Not inIdentity Then
                                 Select Case UCase(gdvOriginal_C.GetRowCellDisplayText(i, "DATA_TYPE"))

@@ -95,7 +95,7 @@ Partial Public Class claScriptVersaoAntigo
                         ' Nullable columns are still made NOT NULL when they appear in the primary
                         ' key list or are the identity column, because a PRIMARY KEY column cannot
                         ' be nullable. They get the same type-based default as below.
-                        If PrimaryKey <> "" And InStr(UCase(PrimaryKey), UCase(gdvOriginal_C.GetRowCellDisplayText(x, "COLUMN_NAME"))) > 0 Or (UCase(identityColumn) <> "" And UCase(gdvOriginal_C.GetRowCellDisplayText(x, "COLUMN_NAME")) = UCase(identityColumn)) Then
+                        If PrimaryKey <> "" And UCase(PrimaryKey) = UCase(gdvOriginal_C.GetRowCellDisplayText(x, "COLUMN_NAME")) Or (UCase(identityColumn) <> "" And UCase(gdvOriginal_C.GetRowCellDisplayText(x, "COLUMN_NAME")) = UCase(identityColumn)) Then
                             If Not TemDefault And Not TemIdentity Then
                                 Select Case UCase(gdvOriginal_C.GetRowCellDisplayText(x, "DATA_TYPE"))
                                     Case "NVARCHAR", "CHAR", "VARCHAR", "TEXT"
