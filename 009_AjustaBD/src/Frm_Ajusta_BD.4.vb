@@ -18,9 +18,12 @@ Partial Public Class Frm_Ajusta_BD
             ' sql starts as Nothing, which VB concatenation treats as an empty string.
             sql = sql & "[" & gdvOriginal_C.GetRowCellDisplayText(row, "COLUMN_NAME") & "] [" & gdvOriginal_C.GetRowCellDisplayText(row, "DATA_TYPE") & "] "
             portype = UCase(gdvOriginal_C.GetRowCellDisplayText(row, "DATA_TYPE"))
-            If portype = "NVARCHAR" Or portype = "CHAR" Or portype = "VARCHAR" Then
+            If portype = "NVARCHAR" Or portype = "CHAR" Or portype = "VARCHAR" Or portype = "NCHAR" Then
                 sql = sql & "(" & IIf(gdvOriginal_C.GetRowCellDisplayText(row, "CHARACTER_MAXIMUM_LENGTH") = "-1", "max", gdvOriginal_C.GetRowCellDisplayText(row, "CHARACTER_MAXIMUM_LENGTH")) & ")"
+            ElseIf portype = "DECIMAL" Then
+                sql = sql & "(" & gdvOriginal_C.GetRowCellDisplayText(row, "NUMERIC_PRECISION") & ", " & gdvOriginal_C.GetRowCellDisplayText(row, "NUMERIC_SCALE") & ")"
             ElseIf portype = "BIGINT" Or portype = "INT" Or portype = "NUMERIC" Then
+                If portype = "NUMERIC" Then sql = sql & "(" & gdvOriginal_C.GetRowCellDisplayText(row, "NUMERIC_PRECISION") & ", " & gdvOriginal_C.GetRowCellDisplayText(row, "NUMERIC_SCALE") & ")"
                 il = fieldIdentity(tb)
                 If Not UCase(il) = "" And UCase(gdvOriginal_C.GetRowCellDisplayText(row, "COLUMN_NAME")) = UCase(il) Then
                     ' campo é identity

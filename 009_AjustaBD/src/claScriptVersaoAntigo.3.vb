@@ -178,10 +178,13 @@ Partial Public Class claScriptVersaoAntigo
                 "[" & gdvOriginal_C.GetRowCellDisplayText(row, "DATA_TYPE") & "] "
 
             Select Case UCase(gdvOriginal_C.GetRowCellDisplayText(row, "DATA_TYPE"))
-                Case "NVARCHAR", "CHAR", "VARCHAR"
-                    ' Only character types take a length, copied as the grid displays it.
-                    campo = campo & "(" & gdvOriginal_C.GetRowCellDisplayText(row, "CHARACTER_MAXIMUM_LENGTH") & ")"
+                Case "NVARCHAR", "CHAR", "VARCHAR", "NCHAR"
+                    ' Character types take a length, copied as the grid displays it (-1 is max).
+                    campo = campo & "(" & IIf(gdvOriginal_C.GetRowCellDisplayText(row, "CHARACTER_MAXIMUM_LENGTH") = "-1", "max", gdvOriginal_C.GetRowCellDisplayText(row, "CHARACTER_MAXIMUM_LENGTH")) & ")"
+                Case "DECIMAL"
+                    campo = campo & "(" & gdvOriginal_C.GetRowCellDisplayText(row, "NUMERIC_PRECISION") & ", " & gdvOriginal_C.GetRowCellDisplayText(row, "NUMERIC_SCALE") & ")"
                 Case "BIGINT", "INT", "NUMERIC"
+                    If UCase(gdvOriginal_C.GetRowCellDisplayText(row, "DATA_TYPE")) = "NUMERIC" Then campo = campo & "(" & gdvOriginal_C.GetRowCellDisplayText(row, "NUMERIC_PRECISION") & ", " & gdvOriginal_C.GetRowCellDisplayText(row, "NUMERIC_SCALE") & ")"
                     ' Identity is only checked for BIGINT, INT and NUMERIC, and the name comes
                     ' from the table as it stands on Modulo.ogConexao.
                     identity = fieldIdentity(tb)

@@ -51,9 +51,9 @@ Partial Public Class claScriptVersaoAntigo
                     Cad_Statement = Cad_Statement + "(" + gdvOriginal_C.GetRowCellDisplayText(x, "NUMERIC_PRECISION") + ", " + gdvOriginal_C.GetRowCellDisplayText(x, "NUMERIC_SCALE") + ")"
                 End If
                 Select Case UCase(gdvOriginal_C.GetRowCellDisplayText(x, "DATA_TYPE"))
-                    Case "NVARCHAR", "CHAR", "VARCHAR"
+                    Case "NVARCHAR", "CHAR", "VARCHAR", "NCHAR"
                         '-- TAMANHO
-                        Cad_Statement = Cad_Statement + "(" + gdvOriginal_C.GetRowCellDisplayText(x, "CHARACTER_MAXIMUM_LENGTH") + ")"
+                        Cad_Statement = Cad_Statement + "(" + IIf(gdvOriginal_C.GetRowCellDisplayText(x, "CHARACTER_MAXIMUM_LENGTH") = "-1", "max", gdvOriginal_C.GetRowCellDisplayText(x, "CHARACTER_MAXIMUM_LENGTH")) + ")"
 
                     Case "BIGINT", "INT", "NUMERIC"
                         ' Only the column whose name matches the identity column, ignoring case,
