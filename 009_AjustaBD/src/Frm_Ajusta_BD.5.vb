@@ -92,7 +92,7 @@ Partial Public Class Frm_Ajusta_BD
 
             For i = 0 To gdvOriginal.RowCount - 1
 
-                pbStatus.Position = (i / (gdvOriginal.RowCount - 1)) * 100
+                pbStatus.Position = If(gdvOriginal.RowCount > 1, (i / (gdvOriginal.RowCount - 1)) * 100, 100)
                 frmEvent()
                 'TABELAS QUE NÃO SÃO PARA SEREM LIMPADAS
                 If (InStr(gdvOriginal.GetRowCellDisplayText(i, "TABLE_NAME"), "Config") = 0 And _
