@@ -61,6 +61,8 @@ Partial Public Class claScriptVersaoAntigo
                 End If
             Next
 
+            lbRetorno = True
+
         Catch ex As Exception
             ComCls.cErro.GravaLogErro(ex, Me, "", True)
         End Try
@@ -145,6 +147,8 @@ Partial Public Class claScriptVersaoAntigo
                     End If
 
                 Next
+
+                lbRetorno = True
             End If
         Catch ex As Exception
             ComCls.cErro.GravaLogErro(ex, Me, "", True)
