@@ -58,7 +58,7 @@ Partial Public Class claScriptVersaoAntigo
             If Not sComandoS1.IsClosed = True Then sComandoS1.Close()
             If sConsultaU.State = ConnectionState.Open Then sConsultaU.Close()
             If sConsulta.State = ConnectionState.Open Then sConsulta.Close()
-            Return False
+            Return True
         Catch ex As Exception
             GravaLog("Tempo:" + Now.Subtract(timerLog).ToString + ";ERRO", False, True)
             ComCls.cErro.GravaLogErro(ex, Me, "", True)
@@ -73,8 +73,10 @@ Partial Public Class claScriptVersaoAntigo
     ''' </summary>
     Private Function financeiroCorrige(ByVal Conexao As String) As Boolean
         Dim timerLog As DateTime
+        Dim cn As SqlClient.SqlConnection = Nothing
+        Dim reader As SqlClient.SqlDataReader = Nothing
         Try
-            Dim cn As New SqlClient.SqlConnection(Conexao)
+            cn = New SqlClient.SqlConnection(Conexao)
             Dim strSql As String = "SELECT "
             strSql &= "C.[Data Caixa], C.Loja, C.[Nº Caixa], C.[Período], C.[Nº Fechamento], "
             strSql &= "(SELECT SUM([Valor Total]) FROM Recebimentos WHERE [Data Caixa] = C.[Data Caixa] AND [Nº Caixa] = C.[Nº Caixa] AND [Período] = C.[Período] AND [Nº Fechamento] = C.[Nº Fechamento] AND [Tipo Pagamento] = 'DINHEIRO' AND Loja = C.Loja) 'DINHEIRO', "
@@ -93,7 +95,7 @@ Partial Public Class claScriptVersaoAntigo
             cn.Open()
             GravaLog(strSql, True, False)
             timerLog = Now
-            Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader()
+            reader = cmd.ExecuteReader()
             GravaLog("Tempo:" + Now.Subtract(timerLog).ToString + ";OK", False, True)
 
             Do While reader.Read
@@ -137,6 +139,9 @@ Partial Public Class claScriptVersaoAntigo
         Catch ex As Exception
             GravaLog("Tempo:" + Now.Subtract(timerLog).ToString + ";ERRO", False, True)
             ComCls.cErro.GravaLogErro(ex, Me, "", True)
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            If cn IsNot Nothing Then cn.Close()
         End Try
     End Function
 
@@ -264,10 +269,13 @@ Partial Public Class claScriptVersaoAntigo
 
     Public Function impressoraFoto(ByVal Conexao As String, ByVal CaminhoImagem As String, ByVal CodigoImpressora As String) As Boolean
         Dim timerLog As DateTime
+        Dim lFile As FileStream = Nothing
+        Dim lReader As StreamReader = Nothing
+        Dim cn As SqlClient.SqlConnection = Nothing
         Try
-            Dim lFile As New FileStream(CaminhoImagem, FileMode.Open, FileAccess.Read, FileShare.Read)
-            Dim lReader As New StreamReader(lFile)
-            Dim cn As New SqlClient.SqlConnection(Conexao)
+            lFile = New FileStream(CaminhoImagem, FileMode.Open, FileAccess.Read, FileShare.Read)
+            lReader = New StreamReader(lFile)
+            cn = New SqlClient.SqlConnection(Conexao)
             Dim sqlFoto As String = "Update ImpressorasCodigos set Foto=@Foto Where [Modelo Impressora]=@Modelo"
             Dim cmd As New SqlClient.SqlCommand(sqlFoto, cn)
             ' In VB the bound is the last index, so Length - 1 gives exactly Length bytes. For
@@ -288,6 +296,10 @@ Partial Public Class claScriptVersaoAntigo
         Catch ex As Exception
             GravaLog("Tempo:" + Now.Subtract(timerLog).ToString + ";ERRO", False, True)
             ComCls.cErro.GravaLogErro(ex, Me, "", True)
+        Finally
+            If lReader IsNot Nothing Then lReader.Close()
+            If lFile IsNot Nothing Then lFile.Close()
+            If cn IsNot Nothing Then cn.Close()
         End Try
     End Function
 
