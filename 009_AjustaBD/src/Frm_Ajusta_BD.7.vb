@@ -197,7 +197,7 @@ Partial Public Class Frm_Ajusta_BD
                     strsql = "UPDATE Recebimentos SET "
                     ' This runs after the cash update for the same closing. The subtraction above
                     ' used the sum of the still-negative withdrawals taken from the select.
-                    strsql &= "[Valor Total] = ABS([Valor Total]), [Valor Líquido] = ABS([Valor Total]) "
+                    strsql &= "[Valor Total] = ABS([Valor Total]), [Valor Líquido] = ABS([Valor Líquido]) "
                     strsql &= " WHERE [Tipo Pagamento] = 'SANGRIA DINHEIRO' AND [Data Caixa] = " & ComCls.C_dateCampo(reader.Item("Data Caixa"))
                     strsql &= " AND [Nº Caixa] = " & reader.Item("Nº Caixa")
                     strsql &= " AND [Período] = " & reader.Item("Período")

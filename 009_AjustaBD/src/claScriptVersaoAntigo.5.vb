@@ -112,7 +112,7 @@ Partial Public Class claScriptVersaoAntigo
             End If
             ' Both columns take the absolute value of Valor Total. For example, a Valor Total of
             ' -30.00 sets Valor Total and Valor Líquido to 30.00.
-            executeQuery("UPDATE [Recebimentos] SET [Valor Total] = ABS([Valor Total]), [Valor Líquido] = ABS([Valor Total]) WHERE [Tipo Pagamento] = 'SANGRIA DINHEIRO' AND [Valor Total] < 0")
+            executeQuery("UPDATE [Recebimentos] SET [Valor Total] = ABS([Valor Total]), [Valor Líquido] = ABS([Valor Líquido]) WHERE [Tipo Pagamento] = 'SANGRIA DINHEIRO' AND [Valor Total] < 0")
             ' Accumulated points are raised to at least the current points, for example 120
             ' accumulated and 150 current becomes 150. Rows already at or above are not touched.
             executeQuery("UPDATE [Clientes] SET [Pontos Acumulados] = Pontos WHERE [Pontos Acumulados] < Pontos")

@@ -125,7 +125,7 @@ Partial Public Class claScriptVersaoAntigo
                     If Not executeQuery(strSql, False) Then Return False
 
                     strSql = "UPDATE Recebimentos SET "
-                    strSql &= "[Valor Total] = ABS([Valor Total]), [Valor Líquido] = ABS([Valor Total]) "
+                    strSql &= "[Valor Total] = ABS([Valor Total]), [Valor Líquido] = ABS([Valor Líquido]) "
                     strSql += " WHERE [Tipo Pagamento] = 'SANGRIA DINHEIRO'" _
                         & " AND [Data Caixa] = " & Converters.C_dateCampo(CStr(reader.Item("Data Caixa"))) _
                         & " AND [Nº Caixa] = " & reader.Item("Nº Caixa") _
