@@ -452,7 +452,7 @@ Partial Public Class claScriptVersaoAntigo
             Else
                 ' C_dblCampo turns the reported length into a number. For example, a length of 255
                 ' is below 500, so the table is rebuilt with nvarchar(500).
-                If C_dblCampo(ComCls.Retorno1) < 500 Then
+                If C_dblCampo(ComCls.Retorno1) < 500 AndAlso C_dblCampo(ComCls.Retorno1) <> -1 Then
                     sSQL = "BEGIN TRANSACTION" & vbNewLine
                     sSQL &= "SET QUOTED_IDENTIFIER ON" & vbNewLine
                     sSQL &= "SET TRANSACTION ISOLATION LEVEL SERIALIZABLE" & vbNewLine
