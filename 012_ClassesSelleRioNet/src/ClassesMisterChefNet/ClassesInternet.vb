@@ -124,6 +124,7 @@ Public Class ClassesInternet
             Call FtpGetCurrentDirectory(hFTPSession, Diretorio_Login, Len(Diretorio_Login))
 
             Diretorio_Login = SeparaNomeDiretorio(Diretorio_Login)
+            If Diretorio_Login.Length > 0 AndAlso Not Diretorio_Login.EndsWith("/") Then Diretorio_Login = Diretorio_Login & "/"
             ' The direct path under "wwwroot/" is tried first. The segment-by-segment creation
             ' below runs only when that fails.
             If Not FtpSetCurrentDirectory(hFTPSession, Diretorio_Login & "wwwroot/" & Diretorio) Then
@@ -787,6 +788,7 @@ Public Class ClassesInternet
             Diretorio_Login = New String(Chr(0), MAX_PATH)
             Call FtpGetCurrentDirectory(hFTPSession, Diretorio_Login, Len(Diretorio_Login))
             Diretorio_Login = SeparaNomeDiretorio(Diretorio_Login)
+            If Diretorio_Login.Length > 0 AndAlso Not Diretorio_Login.EndsWith("/") Then Diretorio_Login = Diretorio_Login & "/"
 
             If Not FtpSetCurrentDirectory(hFTPSession, Diretorio_Login & "database/" & Diretorio) Then
                 ValidaFileOK = False
