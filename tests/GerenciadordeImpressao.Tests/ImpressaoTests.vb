@@ -108,4 +108,18 @@ Public Class ImpressaoTests
         Assert.True(ImprimeArquivo(New AxIOLib.AxIO, String.Join(vbCrLf, pagina)))
         Assert.True(File.Exists("AxIO_LPT1.txt"))
     End Sub
+
+    ' A job moved to its auxiliary destination has its counter line (11) rewritten, as the
+    ' timer does; the receipt's blank line after it and the lines past it, with the 999 ending, stay
+    <Fact>
+    Public Sub LinhaAlteradaMantemLinhasAposLinhaEmBranco()
+        Dim modulo = GetType(Gerenciador_de_Impressao.Frm_Principal_Impressao).Assembly.GetType("Gerenciador_de_Impressao.Gerenciador_Impressao")
+        Dim cabecalho = String.Join(vbCrLf, {"CAIXA1", "CAIXA1", "LPT1", "MECAF 402", "1", "1", "Tela", "-", "-", "-", "2", "3", "0", "0", "0"})
+        Dim arquivo = Path.Combine(Ambiente.Pasta, "AlteraLinha.txt")
+        modulo.GetMethod("Altera_Linha").Invoke(Nothing, {cabecalho & vbCrLf & "MESA: 12" & vbCrLf & "" & vbCrLf & "TOTAL 10,00" & vbCrLf & "999", "0", CShort(11), arquivo})
+
+        Dim texto = CStr(modulo.GetMethod("Le_Arquivo_Texto").Invoke(Nothing, {arquivo}))
+        Assert.Contains("TOTAL 10,00", texto)
+        Assert.Equal("0", File.ReadAllLines(arquivo)(10))
+    End Sub
 End Class
