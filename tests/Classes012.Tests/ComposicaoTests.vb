@@ -35,4 +35,29 @@ Public Class ComposicaoTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ComponenteSemEstoqueNaoParaOsSeguintes()
+        Ambiente.Prepara()
+        Dim guidVenda As String = Guid.NewGuid().ToString()
+        ' a combo of a side with no stock row in this store (618) and a bun (621)
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (618, 620, 621); DELETE FROM [Composições] WHERE [Código Composto] = 620; " &
+                          "INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Loja], [Preço Venda], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque Online], [Unidade], [Grupo]) VALUES " &
+                          "(620, 'COMBO', 1, 30, 0, 1, 0, 0, 'UN', 'LANCHES'), (621, 'PAO DE HAMBURGUER', 1, 1, 50, 0, 0, 0, 'UN', 'INSUMOS'); " &
+                          "INSERT INTO [Composições] ([Código Composto], [Código Composição], [Quantidade], [LOJA]) VALUES (620, 618, 1, 1), (620, 621, 1, 1)")
+        Try
+            Dim cls As New ClasseFuncoesGerais
+            Dim vendeu As Boolean
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() vendeu = cls.VerificaVendaComposicao(Config.ConexaoDados, Config.ConexaoDados, "620", "2", "7", "NOITE", "14/12/2026", "1", False, False, True, guidVenda))
+            Assert.True(mensagens.Count = 0, String.Join(";", mensagens))
+            Assert.True(vendeu)
+            ' the component without stock is passed over, the bun after it is still sold
+            Dim linhas As DataTable = Ambiente.Consulta("SELECT * FROM [Produto Local] WHERE [GuidVenda] = '" & guidVenda & "'")
+            Assert.Equal(1, linhas.Rows.Count)
+            Assert.Equal("PAO DE HAMBURGUER", linhas.Rows(0)("Nome Produto"))
+            Assert.Equal(2D, CDec(linhas.Rows(0)("Quantidade")))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Produto Local] WHERE [GuidVenda] = '" & guidVenda & "'; DELETE FROM [Estoque] WHERE [Código Produto] IN (618, 620, 621); DELETE FROM [Composições] WHERE [Código Composto] = 620")
+        End Try
+    End Sub
+
 End Class
