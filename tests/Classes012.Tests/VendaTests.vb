@@ -25,4 +25,27 @@ Public Class VendaTests
         Assert.Equal("PIZZA MUSSARELA", item("Nome Produto"))
     End Sub
 
+    <Fact>
+    Public Sub ComissaoDaEntregaComOClienteDoPedido()
+        Ambiente.Prepara()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = 13; DELETE FROM [Comissões Local] WHERE [Nº Cupom] = 88001; " &
+                          "INSERT INTO [Movimentação] ([MESA], [Mesa Original], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Data/Hora], [Código Cliente], [Loja Cliente]) " &
+                          "VALUES (13, '13', 600, 'AGUA', 1, 3, 'MESA ABERTA', '2026-12-14 20:00:00', 4321, 1)") ' delivery order 13 of customer 4321 of store 1
+        ClasseFuncoesGerais.ConfigLoja = "1"
+        Config.CaixaNumero = "7"
+        Config.ConfigDataCaixa = "14/12/2026"
+        Try
+            Dim cls As New ClasseFuncoesGerais
+            Dim gravou As Boolean
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() gravou = cls.ComissaoPagamentoInsert(Config.ConexaoDados, "Entrega", "9901", "14/12/2026 20:30:00", "88001", "5,00", "MARIA", False, "13", False))
+            Assert.True(mensagens.Count = 0, String.Join(";", mensagens))
+            Assert.True(gravou)
+            Dim comissao As DataRow = Ambiente.Consulta("SELECT * FROM [Comissões Local] WHERE [Nº Cupom] = 88001").Rows(0)
+            Assert.Equal(4321, CInt(comissao("Código Cliente")))
+            Assert.Equal(1, CInt(comissao("Loja Cliente")))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = 13; DELETE FROM [Comissões Local] WHERE [Nº Cupom] = 88001")
+        End Try
+    End Sub
+
 End Class
