@@ -691,11 +691,12 @@ Module Frm_FuncoesFerramentas
     ''' </summary>
     Public Function QueryExecuteBD(ByVal Conn As String, ByVal Consulta As String, ByVal Web As Boolean) As Boolean
         QueryExecuteBD = False
+        Dim StringConnection As SqlConnection = Nothing
         Try
             If Web = True Then
                 OpenWeb.RetonaConsulta(Consulta, "masternet", "SENHA_WEBSERVICE")
             Else
-                Dim StringConnection As New SqlConnection(Conn)
+                StringConnection = New SqlConnection(Conn)
                 ' The temp table is created on the same connection before Consulta runs, so the
                 ' command text can reference #PAFECF_BLOCOVII. The table lasts only until this
                 ' connection closes.
@@ -716,6 +717,7 @@ Module Frm_FuncoesFerramentas
             End If
             QueryExecuteBD = True
         Catch ex As Exception
+            If StringConnection IsNot Nothing Then StringConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Function
