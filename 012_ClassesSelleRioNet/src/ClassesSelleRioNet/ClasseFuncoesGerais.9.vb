@@ -301,6 +301,7 @@ Partial Public Class ClasseFuncoesGerais
 
         Catch exErro As System.Exception
 
+            If cn IsNot Nothing Then cn.Close()
             KeyBloqueado(False)
 
             Call GravaLog("Tempo:" & DateTime.Now.Subtract(Tempo).ToString & ";ERRO", False, True)
