@@ -453,6 +453,7 @@ Namespace ClassesMisterChefNet
                 strSql += " 														X.COO = I1.COO  " & vbCrLf
                 strSql += " 														AND X.[Nº LOJA] = I1.[Nº LOJA]  " & vbCrLf
                 strSql += " 														AND X.[Nº SERIE ECF] = I1.[Nº SERIE ECF]  " & vbCrLf
+                strSql += " 														AND X.CANCELADO = 'N'  " & vbCrLf
                 strSql += " 														AND (X.QUANTIDADE * X.[VALOR UNITARIO]) > (I1.QUANTIDADE * I1.[VALOR UNITARIO])  " & vbCrLf
                 strSql += " 													)  " & vbCrLf
                 strSql += " 								)  " & vbCrLf
