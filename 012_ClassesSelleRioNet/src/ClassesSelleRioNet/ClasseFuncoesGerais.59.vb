@@ -192,6 +192,7 @@ Partial Public Class ClasseFuncoesGerais
             sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "X.COO = I1.COO  " & vbNewLine
             sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND X.[Nº LOJA] = I1.[Nº LOJA]  " & vbNewLine
             sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND X.[Nº SERIE ECF] = I1.[Nº SERIE ECF]  " & vbNewLine
+            sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND X.CANCELADO = 'N'  " & vbNewLine
             sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND (X.QUANTIDADE * X.[VALOR UNITARIO]) > (I1.QUANTIDADE * I1.[VALOR UNITARIO])  " & vbNewLine
             sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & ")  " & vbNewLine
             sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & ")  " & vbNewLine
@@ -284,6 +285,7 @@ Partial Public Class ClasseFuncoesGerais
             sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "X.COO = I1.COO  " & vbNewLine
             sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND X.[Nº LOJA] = I1.[Nº LOJA]  " & vbNewLine
             sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND X.[Nº SERIE ECF] = I1.[Nº SERIE ECF]  " & vbNewLine
+            sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND X.CANCELADO = 'N'  " & vbNewLine
             sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND (X.QUANTIDADE * X.[VALOR UNITARIO]) > (I1.QUANTIDADE * I1.[VALOR UNITARIO])  " & vbNewLine
             sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & ")  " & vbNewLine
             sql &= vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & ")  " & vbNewLine
