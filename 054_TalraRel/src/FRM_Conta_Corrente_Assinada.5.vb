@@ -163,7 +163,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
 
 
             If SeVazio(arzCabecalho) Then
-                MsgBox("Erro ao ler arquivo (" & arqINI & ") de impressão do ponto (" & NomePonto & ")", MsgBoxStyle.YesNoCancel, Config.paf_nome)
+                MsgBox("Erro ao ler arquivo (" & arqINI & ") de impressão do ponto (" & NomePonto & ")", MsgBoxStyle.Critical, Config.paf_nome)
                 Exit Function
             End If
 

@@ -81,7 +81,7 @@ Partial Public Class ClasseFuncoesGerais
 
                 'verifica se existe cabeçalho e retorno de linha
                 If cabecalho4 = "" Then
-                    MsgBox("Ocorreu  um erro ao ler arquivo " & ini & " de impressão do ponto: " & ponto, MsgBoxStyle.YesNoCancel, Configuracoes.Config.paf_nome)
+                    MsgBox("Ocorreu  um erro ao ler arquivo " & ini & " de impressão do ponto: " & ponto, MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
                     Exit Function
                 End If
 
