@@ -1245,10 +1245,10 @@ paraCaixa:
     ''' </summary>
     Private Function prepararMapeamentoCampos(dadosTabela As DataTable, configConexaoSQL As String, tabelaDestino As String) As Hashtable
 
+        Dim sqlConn As SqlClient.SqlConnection = Nothing
         Try
             Dim resultadoHash As New Hashtable
             Dim comandoConsulta As SqlClient.SqlCommand
-            Dim sqlConn As SqlClient.SqlConnection
             Dim indice As Integer
             Dim nomeCampoSql, nomeCampoAccess As String
 
@@ -1306,6 +1306,8 @@ paraCaixa:
         Catch ex As Exception
             ComCls.cErro.GravaLogErro(ex, , "prepararMapeamentoCampos")
             Return Nothing
+        Finally
+            If sqlConn IsNot Nothing Then sqlConn.Dispose()
         End Try
     End Function
 
