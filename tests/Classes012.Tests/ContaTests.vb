@@ -35,4 +35,20 @@ Public Class ContaTests
         Assert.Equal("CONTA FECHADA", Ambiente.Consulta("SELECT [Situação] FROM [Movimentação] WHERE [Mesa] = 22").Rows(0)(0))
     End Sub
 
+    <Fact>
+    Public Sub SubtotalDaMesaComPizzaEmMetadesSemIdDeFracao()
+        Ambiente.Prepara()
+        ' table 24: a pizza in two halves (one counter, no fraction id) and two waters
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = 24; " &
+                          "INSERT INTO [Movimentação] ([MESA], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [1/3]) VALUES " &
+                          "(24, 700, 'PIZZA CALABRESA', 0.5, 40, 1, 1), (24, 701, 'PIZZA MUSSARELA', 0.5, 40, 1, 1), (24, 600, 'AGUA', 2, 3, 2, 0)")
+        Dim cls As New ClasseFuncoesGerais
+        ' fractions charged at the higher price: the pizza once at 40.00, with the waters 46.00
+        Dim somou As Boolean
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() somou = cls.SubtotalNumeroRetorno("24", True))
+        Assert.True(mensagens.Count = 0, String.Join(";", mensagens))
+        Assert.True(somou)
+        Assert.Equal(46D, CDec(cls.Retorno1))
+    End Sub
+
 End Class
