@@ -51,4 +51,34 @@ Public Class ContaTests
         Assert.Equal(46D, CDec(cls.Retorno1))
     End Sub
 
+    <Fact>
+    Public Sub ServicoDaMeiaPizzaComDesconto()
+        Ambiente.Prepara()
+        ClasseFuncoesGerais.ConfigLoja = "1"
+        ' table 26: half a 40,00 pizza with 4,00 off each unit, which charges service
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = 26; " &
+                          "INSERT INTO [Movimentação] ([MESA], [Mesa Original], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Valor Desconto], [Contador Inteiros], [1/3], [Cobrar Serviço], [Cobrar Consumação], [Adicional], [Código Adicional], [Impresso], [CodProdutoPai], [Situação], [Loja Cliente]) " &
+                          "VALUES (26, '26', 700, 'PIZZA CALABRESA', 0.5, 40, 4, 1, 1, 1, 0, 0, 0, 0, 0, 'MESA ABERTA', 1)")
+        ' 10% service, fractions not charged at the higher price
+        Dim antes = {Config.Config_Vendas_Cobrar_Servico, Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior}
+        Dim taxa = Config.Config_Vendas_Valor_Servico
+        Config.Config_Vendas_Cobrar_Servico = True : Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior = False
+        Config.Config_Vendas_Valor_Servico = "0,1"
+        Dim cls As New ClasseFuncoesGerais
+        Dim conta As New RalreTix.Models.Conta
+        Dim fechou As Boolean
+        Try
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() fechou = cls.ContaNumeroImprime(Config.ConexaoDados, "26", "Mesa", "CAIXA", "C:\Ms\Misterchefnet\Misterchefnet.ini", "Rot: 2", "0", "", "MARIA", "0", "1", "", "SP", False, False,
+                                                                                             "", "", "", "", "", False, conta:=conta))
+            Assert.True(mensagens.Count = 0, String.Join(";", mensagens))
+        Finally
+            Config.Config_Vendas_Cobrar_Servico = antes(0) : Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior = antes(1)
+            Config.Config_Vendas_Valor_Servico = taxa
+        End Try
+        Assert.True(fechou)
+        ' 0,5 x 36,00 = 18,00, and its 10% service 1,80
+        Assert.Equal(18D, conta.ValorSubtotal)
+        Assert.Equal(1.8D, conta.ValorServico)
+    End Sub
+
 End Class
