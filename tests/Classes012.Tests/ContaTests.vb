@@ -40,12 +40,17 @@ Public Class ContaTests
         Ambiente.Prepara()
         ' table 24: a pizza in two halves (one counter, no fraction id) and two waters
         Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = 24; " &
-                          "INSERT INTO [Movimentação] ([MESA], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [1/3]) VALUES " &
-                          "(24, 700, 'PIZZA CALABRESA', 0.5, 40, 1, 1), (24, 701, 'PIZZA MUSSARELA', 0.5, 40, 1, 1), (24, 600, 'AGUA', 2, 3, 2, 0)")
+                          "INSERT INTO [Movimentação] ([MESA], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [1/3], [Situação]) VALUES " &
+                          "(24, 700, 'PIZZA CALABRESA', 0.5, 40, 1, 1, 'MESA ABERTA'), (24, 701, 'PIZZA MUSSARELA', 0.5, 40, 1, 1, 'MESA ABERTA'), (24, 600, 'AGUA', 2, 3, 2, 0, 'MESA ABERTA')")
         Dim cls As New ClasseFuncoesGerais
         ' fractions charged at the higher price: the pizza once at 40.00, with the waters 46.00
         Dim somou As Boolean
-        Dim mensagens = Ambiente.FechandoMensagens(Sub() somou = cls.SubtotalNumeroRetorno("24", True))
+        Dim mensagens As List(Of String)
+        Try
+            mensagens = Ambiente.FechandoMensagens(Sub() somou = cls.SubtotalNumeroRetorno("24", True))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = 24")
+        End Try
         Assert.True(mensagens.Count = 0, String.Join(";", mensagens))
         Assert.True(somou)
         Assert.Equal(46D, CDec(cls.Retorno1))
@@ -74,6 +79,7 @@ Public Class ContaTests
         Finally
             Config.Config_Vendas_Cobrar_Servico = antes(0) : Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior = antes(1)
             Config.Config_Vendas_Valor_Servico = taxa
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = 26")
         End Try
         Assert.True(fechou)
         ' 0,5 x 36,00 = 18,00, and its 10% service 1,80
