@@ -30,6 +30,7 @@ Partial Public Module FuncoesDados
         ' It sits outside the Try, so if ComCLS is Nothing the error reaches the caller instead of
         ' the message box.
         ComCLS.ZeraRetornos15()
+        Dim DaConn As SqlConnection = Nothing
         Try
             If TemWEB Then
                 Dim ds As New DataSet
@@ -213,7 +214,7 @@ RetornaRetornoCampo:
                 ' Leaves the Try so the SQL Server path below never runs for a web query.
                 Exit Try
             End If
-            Dim DaConn As New SqlConnection(StringConnR)
+            DaConn = New SqlConnection(StringConnR)
             Dim Dacmd As New SqlCommand(Comando, DaConn)
             ' Zero means no time limit, so a slow query blocks the calling thread until it
             ' completes.
@@ -395,6 +396,8 @@ RetornaRetornoCampo2:
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If DaConn IsNot Nothing Then DaConn.Close()
         End Try
         Return Testou
     End Function
