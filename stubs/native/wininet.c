@@ -280,15 +280,14 @@ int FtpFindFirstFileA(int h, const char *padrao, WIN32_FIND_DATA *dados, int fla
     return hb;
 }
 
-/* a declaração do chamador passa o registro por valor (ByVal): avança a busca, sem como
-   devolver o registro */
-long long InternetFindNextFileA(long long h, WIN32_FIND_DATA dados)
+/* avança a busca e devolve o próximo registro, que o chamador passa por referência */
+int InternetFindNextFileA(int h, WIN32_FIND_DATA *dados)
 {
-    (void)dados;
-    if (h <= 0 || h >= MAXH || handles[h].tipo != BUSCA) return 0;
+    if (h <= 0 || h >= MAXH || handles[h].tipo != BUSCA || !dados) return 0;
     Handle *b = &handles[h];
     if (b->atual + 1 >= b->total) return 0;
     b->atual++;
+    preenche(b, dados);
     return 1;
 }
 
