@@ -319,7 +319,7 @@ Partial Public Class ClasseFuncoesGerais
     End Function
 
     ''' <summary>
-    ''' Returns the whole file as one string. On any failure it shows the message and returns ""
+    ''' Returns the whole file as one string. On any failure it shows the message and returns Nothing
     ''' instead of throwing. StreamReader with only a path reads UTF-8 and detects a byte-order
     ''' mark.
     ''' </summary>
@@ -334,7 +334,7 @@ Partial Public Class ClasseFuncoesGerais
             Return Texto
 
         Catch exc As Exception
-            Texto = ""
+            Texto = Nothing
             MsgBox(exc.Message & " Carrega_Arquivo_Valido", MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
         Finally
             ' Finally runs on the Return path too, so the file is closed whether or not reading

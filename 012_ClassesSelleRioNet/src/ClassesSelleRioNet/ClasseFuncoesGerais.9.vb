@@ -586,6 +586,7 @@ Partial Public Class ClasseFuncoesGerais
 
             'RECEBE DADOS DO ARQUIVO
             Dim Cadeia As String = Carrega_Arquivo_Valido(Arquivo)
+            If Cadeia Is Nothing Then Exit Function
 
             'GRAVA PULA LINHA DE IMPRESSAO
             Cadeia += PulaLinhaImpressao
