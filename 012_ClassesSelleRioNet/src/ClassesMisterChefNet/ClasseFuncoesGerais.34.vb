@@ -52,6 +52,7 @@ Partial Public Class ClasseFuncoesGerais
                 ' Nome line.
                 ProcuraCampos1("Nome Cliente", Conn, "Execute Cadastro_Portaria_Seleciona_Infos_Cartao " + Util.Conversoes.Converters.Formata_Numerico_Dados(Mesa), False)
             Catch ex As Exception
+                Retorno1 = ""
 
             End Try
 
