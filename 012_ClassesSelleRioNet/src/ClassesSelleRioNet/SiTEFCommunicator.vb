@@ -28,7 +28,7 @@ Public Class SiTefCommunicator
 
             SplitArray(arrayLinhas029, indexPrimeiraViaEstabelecimento, arrayClientneViaCliente, arrayClientViaEstabelecimento)
             ' With no store part, the store copy repeats the customer lines.
-            If (arrayClientViaEstabelecimento Is Nothing Or arrayClientViaEstabelecimento.Length = 0) Then arrayClientViaEstabelecimento = arrayClientneViaCliente
+            If (arrayClientViaEstabelecimento Is Nothing OrElse arrayClientViaEstabelecimento.Length = 0) Then arrayClientViaEstabelecimento = arrayClientneViaCliente
 
             Dim comprovanteVia As ComprovanteTEF
             If (arrayClientneViaCliente.Length > 1) Then
