@@ -21,4 +21,20 @@ Public Class IniTests
         Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Configura Ini]").Rows.Count)
     End Sub
 
+    ' An older Misterchefnet.ini without [Geral] GravaLogSql: the start's check of the file
+    ' (CriaMisterConfig) writes that key and the keys checked after it
+    <Fact>
+    Public Sub IniAntigoRecebeAsChavesQueFaltam()
+        Ambiente.Prepara()
+        Const Ini As String = "C:/Ms/MisterChefNet/Misterchefnet.ini"
+        Dim antes As String = File.ReadAllText(Ini)
+        Try
+            Call New claMisterChefINI().CriaMisterConfig()
+            Assert.Equal("1", ClasseFuncoesGerais.CampoLeINI("GERAL", "GravaLogSql", "", "C:\Ms\MisterChefNet\Misterchefnet.ini"))
+            Assert.Equal("0", ClasseFuncoesGerais.CampoLeINI("Caixa", "Tela Preferida PED", "", "C:\Ms\MisterChefNet\Misterchefnet.ini"))
+        Finally
+            File.WriteAllText(Ini, antes)
+        End Try
+    End Sub
+
 End Class
