@@ -35,4 +35,47 @@ Public Class ConfigTests
         Assert.Equal("", Config.ConfigLicenca)
     End Sub
 
+    ' A till's Misterchefnet.ini with [Caixa] Servico Destacado written as S: the account settings
+    ' read after that key still load
+    <Fact>
+    Public Sub ChaveNaoNumericaNoIniNaoParaAsConfiguracoesDaConta()
+        Ambiente.Prepara()
+        Const Ini As String = "C:/Ms/MisterChefNet/Misterchefnet.ini"
+        Dim antes As String = File.ReadAllText(Ini)
+        Ambiente.Consulta("UPDATE [Configurações Conta] SET [TelefoneProcon] = '151'")
+        File.AppendAllText(Ini, "[Caixa]" & vbCrLf & "Servico Destacado=S" & vbCrLf)
+        Try
+            Config.ConfigEstado = "SP"
+            Config.Config_TelefoneProcon = ""
+            Ambiente.FechandoMensagens(Sub() Call New ClasseFuncoesGerais().ConfiguracaoMrCHEF(False))
+            Assert.Equal("151", Config.Config_TelefoneProcon)
+            Assert.False(Config.Config_Conta_Imprime_Servico_Destacado)
+        Finally
+            File.WriteAllText(Ini, antes)
+            Ambiente.Consulta("UPDATE [Configurações Conta] SET [TelefoneProcon] = NULL")
+        End Try
+    End Sub
+
+    ' The program's first load on a till whose printer model (INI [IMPRESSORA CAIXA] Modelo) has no
+    ' control codes in the database, so no SAT settings can be built: the other settings still
+    ' load, with no error message
+    <Fact>
+    Public Sub ConfiguracoesCarregadasSemAsDoSat()
+        Ambiente.Prepara()
+        Const Ini As String = "C:/Ms/MisterChefNet/Misterchefnet.ini"
+        Dim antes As String = File.ReadAllText(Ini)
+        Dim satAntes As ElroTor.ConfiguracaoSat = Config.ConfiguracoesSat
+        File.AppendAllText(Ini, "[IMPRESSORA CAIXA]" & vbCrLf & "Modelo=MP-4200 TH" & vbCrLf)
+        Try
+            Config.ConfigEstado = "SP"
+            Config.ConfiguracoesSat = Nothing ' none yet, as at the program's start
+            Dim carregou As Boolean
+            Assert.Empty(Ambiente.FechandoMensagens(Sub() carregou = New ClasseFuncoesGerais().ConfiguracaoMrCHEF(False)))
+            Assert.True(carregou)
+        Finally
+            File.WriteAllText(Ini, antes)
+            Config.ConfiguracoesSat = satAntes
+        End Try
+    End Sub
+
 End Class
