@@ -335,7 +335,7 @@ Namespace ClassesMisterChefNet
                 dt.Rows(i)("Contador Inteiros") = contadorInteiros
                 ' With the setting off, or on a row that is not a fraction, the row counts as one
                 ' whole item and its surcharge columns stay untouched.
-                If Not Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior OrElse Not CBool(dt.Rows(i)("1/3")) Then
+                If Not Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior OrElse IsDBNull(dt.Rows(i)("1/3")) OrElse Not CBool(dt.Rows(i)("1/3")) Then
                     contadorInteiros += 1
                     Continue For
                 End If
