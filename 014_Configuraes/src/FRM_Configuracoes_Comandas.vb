@@ -409,9 +409,11 @@ Partial Public Class FRM_Configuracoes_Comandas
             cm.Parameters.Add("@Codigo", SqlDbType.VarChar, 255).Value = CodigoImpressora
             ' The binary parameter's size equals the file length, so the whole file is stored.
             cm.Parameters.Add("@Foto", SqlDbType.Binary, FS.Length).Value = ImageData
-            cm.Connection.Open()
-            cm.ExecuteNonQuery()
-            cm.Connection.Close()
+            SR.Close()
+            Using cn
+                cm.Connection.Open()
+                cm.ExecuteNonQuery()
+            End Using
             ' True only after the update has executed.
             SalvaImagemImpressora = True
 
