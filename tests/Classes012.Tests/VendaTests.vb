@@ -48,4 +48,27 @@ Public Class VendaTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ItemDaMesaGuardaSuaMesaOriginalComOutraMesaAgrupada()
+        Ambiente.Prepara()
+        ' elsewhere in the store table 31 was grouped into table 32, which holds a happy-hour item from 31
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 604; DELETE FROM [Movimentação] WHERE [Mesa] IN (13, 31, 32); DELETE FROM [itenshappyhour] WHERE [MESA] = 32; " &
+                          "INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Produto], [Loja], [Preço Venda], [Quantidade Estoque], [Local Impressão], [Cobrar Serviço], [Produto Composto]) " &
+                          "VALUES (604, 'SUCO', 'SUCO', 1, 6, 10, 'COZINHA', 1, 0); " &
+                          "INSERT INTO [Movimentação] ([MESA], [Mesa Original], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Numero Sequencia], [Situação], [Loja Cliente], [GuidAdicional]) VALUES " &
+                          "(13, '13', 600, 'AGUA', 1, 3, 1, 79, 'MESA ABERTA', 1, NULL), " & ' table 13 open with one item
+                          "(31, '31', 0, 'MESA AGRUPADA', 0, 0, 1, 80, 'MESA AGRUPADA', 1, '" & Guid.Empty.ToString() & "'), (32, '31', 600, 'AGUA', 1, 3, 1, 80, 'MESA ABERTA', 1, '" & Guid.Empty.ToString() & "'); " &
+                          "INSERT INTO [itenshappyhour] ([ContadorUnico], [MESA], [codloja]) SELECT [Contador Unico], 32, 1 FROM [Movimentação] WHERE [Mesa] = 32")
+        ClasseFuncoesGerais.ConfigLoja = "1"
+        Dim cls As New ClasseFuncoesGerais With {.FrmVenda = "Mesa"}
+        Dim vendeu As Boolean
+        ' an item sold on table 13, which no grouping touches
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() vendeu = cls.VendeProdutoMovimento(Config.ConexaoDados, False, "13", "1", "604", "1", "6,00", "0", "MESA ABERTA", "", "1", "", "", "", "", "MARIA", "32",
+                                                                                          False, "1", "", "", "0", False, "", "", "", "0", "0", False, "", True, "", "1", False, "", False, False,
+                                                                                          "14/12/2026", False, False, False, False, "", False, "", ""))
+        Assert.True(mensagens.Count = 0, String.Join(";", mensagens))
+        Assert.True(vendeu)
+        Assert.Equal("13", CStr(Ambiente.Consulta("SELECT [Mesa Original] FROM [Movimentação] WHERE [Mesa] = 13 AND [Código Produto] = 604").Rows(0)(0)))
+    End Sub
+
 End Class
