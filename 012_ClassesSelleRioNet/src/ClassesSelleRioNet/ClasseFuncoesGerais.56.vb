@@ -406,7 +406,7 @@ Partial Public Class ClasseFuncoesGerais
             cmdtext &= " FROM " & vbCrLf
             cmdtext &= "    [folha_Inventario_Local] " & vbCrLf
             cmdtext &= " WHERE " & vbCrLf
-            cmdtext &= "    deletar=1 " & vbCrLf
+            cmdtext &= "    deletar=1 AND saida_almoxarifado > 0 " & vbCrLf
             cmdtext &= " GROUP BY " & vbCrLf
             cmdtext &= "    codigo_produto, " & vbCrLf
             cmdtext &= "    data, " & vbCrLf
@@ -435,7 +435,7 @@ Partial Public Class ClasseFuncoesGerais
                     cmdtext &= "    codigo_produto= " & Util.Numero.banco(codigo_Produto) & " AND "
                     cmdtext &= "    data= " & Util.Data.banco(Data) & " AND "
                     cmdtext &= "    loja= " & Util.Numero.banco(loja) & " AND "
-                    cmdtext &= "    deletar=1"
+                    cmdtext &= "    deletar=1 AND saida_almoxarifado > 0"
 
                     db = New Util.Banco(Config.ConexaoDados)
                     db.execute(cmdtext)
@@ -481,7 +481,7 @@ Partial Public Class ClasseFuncoesGerais
             cmdtext &= " FROM " & vbCrLf
             cmdtext &= "    [folha_Inventario_Local] " & vbCrLf
             cmdtext &= " WHERE " & vbCrLf
-            cmdtext &= "    deletar=1 " & vbCrLf
+            cmdtext &= "    deletar=1 AND desperdicio > 0 " & vbCrLf
             cmdtext &= " GROUP BY " & vbCrLf
             cmdtext &= "    codigo_produto, " & vbCrLf
             cmdtext &= "    data, " & vbCrLf
@@ -510,7 +510,7 @@ Partial Public Class ClasseFuncoesGerais
                     cmdtext &= "    codigo_produto= " & Util.Numero.banco(codigo_Produto) & " AND "
                     cmdtext &= "    data= " & Util.Data.banco(Data) & " AND "
                     cmdtext &= "    loja= " & Util.Numero.banco(loja) & " AND "
-                    cmdtext &= "    deletar=1"
+                    cmdtext &= "    deletar=1 AND desperdicio > 0"
 
                     db = New Util.Banco(Config.ConexaoDados)
                     db.execute(cmdtext)
