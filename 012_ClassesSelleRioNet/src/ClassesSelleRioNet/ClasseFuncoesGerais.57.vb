@@ -38,8 +38,8 @@ Partial Public Class ClasseFuncoesGerais
             Dim dsnGeral As DataSet
             Dim dtrGeral As DataRow, intContador As Integer
             Try
-                ' The select below takes every staged row with deletar=1, not only the ones marked
-                ' here. The delete then removes only deletar=1 rows of each group, so rows staged
+                ' The select below takes the staged transfers out with deletar=1, also ones marked
+                ' by an earlier run. The delete then removes only those rows of each group, so rows staged
                 ' after this mark are neither summed nor deleted.
                 strSelect = "Update [folha_Inventario_Local] SET deletar=1 Where saida_transferencia_loja > 0"
                 clsBanco = New Util.Banco(Configuracoes.Config.ConexaoDados)
@@ -58,7 +58,7 @@ Partial Public Class ClasseFuncoesGerais
                 strSelect += " FROM " & vbCrLf
                 strSelect += "    [folha_Inventario_Local] " & vbCrLf
                 strSelect += " WHERE " & vbCrLf
-                strSelect += "    deletar=1 " & vbCrLf
+                strSelect += "    deletar=1 AND saida_transferencia_loja > 0 " & vbCrLf
                 strSelect += " GROUP BY " & vbCrLf
                 strSelect += "    codigo_produto, " & vbCrLf
                 strSelect += "    data, " & vbCrLf
@@ -91,7 +91,7 @@ Partial Public Class ClasseFuncoesGerais
                         strSelect += "    codigo_produto= " & Numero.banco(strcodigo_produto, False) & " AND "
                         strSelect += "    data= " & Util.Data.banco(strdata, False) & " AND "
                         strSelect += "    loja= " & Numero.banco(strloja, False) & " AND "
-                        strSelect += "    deletar=1"
+                        strSelect += "    deletar=1 AND saida_transferencia_loja > 0"
                         clsBanco = New Util.Banco(Configuracoes.Config.ConexaoDados)
                         clsBanco.execute(strSelect, False)
                         ' Progress is rows done over rows total; row 3 of 8 gives CInt(37.5),
@@ -134,8 +134,8 @@ Partial Public Class ClasseFuncoesGerais
             Dim dsnGeral As DataSet
             Dim dtrGeral As DataRow, intContador As Integer
             Try
-                ' Same marking rule as the transfer-out copy; the select still takes all deletar=1
-                ' rows.
+                ' Same marking rule as the transfer-out copy; the select takes the deletar=1 rows
+                ' of transfers in only.
                 strSelect = "Update [folha_Inventario_Local] SET deletar=1 Where entrada_transferencia_loja > 0"
                 clsBanco = New Util.Banco(Configuracoes.Config.ConexaoDados)
                 clsBanco.execute(strSelect, False)
@@ -151,7 +151,7 @@ Partial Public Class ClasseFuncoesGerais
                 strSelect += " FROM " & vbCrLf
                 strSelect += "    [folha_Inventario_Local] " & vbCrLf
                 strSelect += " WHERE " & vbCrLf
-                strSelect += "    deletar=1 " & vbCrLf
+                strSelect += "    deletar=1 AND entrada_transferencia_loja > 0 " & vbCrLf
                 strSelect += " GROUP BY " & vbCrLf
                 strSelect += "    codigo_produto, " & vbCrLf
                 strSelect += "    data, " & vbCrLf
@@ -181,7 +181,7 @@ Partial Public Class ClasseFuncoesGerais
                         strSelect += "    codigo_produto= " & Numero.banco(strcodigo_produto, False) & " AND "
                         strSelect += "    data= " & Util.Data.banco(strdata, False) & " AND "
                         strSelect += "    loja= " & Numero.banco(strloja, False) & " AND "
-                        strSelect += "    deletar=1"
+                        strSelect += "    deletar=1 AND entrada_transferencia_loja > 0"
                         clsBanco = New Util.Banco(Configuracoes.Config.ConexaoDados)
                         clsBanco.execute(strSelect, False)
                         If CDbl(intContador + 1) / _
@@ -238,7 +238,7 @@ Partial Public Class ClasseFuncoesGerais
                 strSelect += " FROM " & vbCrLf
                 strSelect += "    [folha_Inventario_Local] " & vbCrLf
                 strSelect += " WHERE " & vbCrLf
-                strSelect += "    deletar=1 " & vbCrLf
+                strSelect += "    deletar=1 AND Inventariado = 1 " & vbCrLf
                 ' Rows are not summed here; they are applied one at a time in contador order
                 ' within each product, day and store.
                 strSelect += " ORDER BY " & vbCrLf
@@ -269,7 +269,7 @@ Partial Public Class ClasseFuncoesGerais
                         strSelect += "    codigo_produto= " & Numero.banco(strcodigo_produto, False) & " AND "
                         strSelect += "    data= " & Util.Data.banco(strdata, False) & " AND "
                         strSelect += "    loja= " & Numero.banco(strloja, False) & " AND "
-                        strSelect += "    deletar=1 AND "
+                        strSelect += "    deletar=1 AND Inventariado = 1 AND "
                         ' contador is part of the key, so only the staged row just applied is
                         ' removed.
                         strSelect += "    contador= " & Numero.banco(strcontador, False)
