@@ -446,9 +446,9 @@ Partial Public Class FRM_Fechamento_Caixa_New
                     End If
 
                     ' Polls the latest inventory row once a second on the UI thread, with no
-                    ' timeout. It leaves only when the status becomes something other than 1 or 2,
-                    ' so a run that stays at status 2 keeps the form waiting here.
-                    While statusInventario = 1 Or statusInventario = 2
+                    ' timeout. It leaves only when the status becomes something other than 1,
+                    ' so a failed run's status 2 ends the wait.
+                    While statusInventario = 1
                         UltimoDataInventarioSPED()
                         System.Threading.Thread.Sleep(1000)
                     End While

@@ -215,9 +215,9 @@ NomeInventario:
                 lblAguarde.Font = New System.Drawing.Font("Arial", 14, System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
                 lblAguarde.Visible = True
                 Application.DoEvents()
-                ' Polls once per second on the form's thread. Status 2 keeps the wait going as
-                ' well as status 1, so the loop ends only on another value.
-                While statusInventario = 1 Or statusInventario = 2
+                ' Polls once per second on the form's thread, while the status stays 1; a failed
+                ' run's status 2 ends the wait.
+                While statusInventario = 1
                     UltimoDataInventarioSPED()
                     System.Threading.Thread.Sleep(1000)
                 End While

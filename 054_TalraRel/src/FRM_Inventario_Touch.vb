@@ -220,9 +220,9 @@ Public Class FRM_Inventario_Touch
                     Me.lblAguarde.Visible = True
                     Application.DoEvents()
 
-                    ' Waits while the status is 1 or 2, reading it again from the table once a
+                    ' Waits while the status is 1, reading it again from the table once a
                     ' second. The form stays blocked during the wait.
-                    While statusInventario = 1 Or statusInventario = 2
+                    While statusInventario = 1
                         UltimoDataInventarioSPED()
                         Threading.Thread.Sleep(1000)
                     End While

@@ -508,9 +508,9 @@ Partial Public Class FRM_Producao_Compostos
                     Application.DoEvents()
 
                     ' The wait runs on the UI thread and ends only when the re-read status is
-                    ' neither 1 nor 2. UltimoDataInventarioSPED refreshes statusInventario once a
+                    ' not 1. UltimoDataInventarioSPED refreshes statusInventario once a
                     ' second. The label is shown by the DoEvents above, before the loop starts.
-                    Do While Me.statusInventario = 1 Or Me.statusInventario = 2
+                    Do While Me.statusInventario = 1
 
                         UltimoDataInventarioSPED()
 

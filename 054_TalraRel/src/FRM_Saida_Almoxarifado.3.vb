@@ -90,9 +90,9 @@ Partial Public Class FRM_Saida_Almoxarifado
                         Cursor = Cursors.WaitCursor
                         lblAguarde.Visible = True
                         Application.DoEvents()
-                        ' Status 2 also keeps the loop running, so it ends only once the stored
-                        ' status becomes something other than 1 or 2.
-                        While (statusInventario = 1 Or statusInventario = 2)
+                        ' Status 2 ends the loop as well, so it runs only while the stored
+                        ' status stays 1.
+                        While (statusInventario = 1)
                             UltimoDataInventarioSPED()
                             Threading.Thread.Sleep(1000)
                         End While

@@ -88,7 +88,7 @@ Partial Public Class FRM_Transferencia_Estoques
                     Me.Cursor = Cursors.WaitCursor
                     lblAguarde.Visible = True
                     Application.DoEvents()
-                    While statusInventario = 1 Or statusInventario = 2
+                    While statusInventario = 1
                         UltimoDataInventarioSPED()
                         Threading.Thread.Sleep(1000)
                     End While

@@ -53,10 +53,10 @@ Partial Public Class FRM_Transferencia_Estoques_Lojas
                     Cursor = Cursors.WaitCursor
                     lblAguarde.Visible = True
                     Application.DoEvents()
-                    ' Keeps waiting while the newest snapshot row reports status 1 or 2,
+                    ' Keeps waiting while the newest snapshot row reports status 1,
                     ' re-reading it once a second; the form's thread is blocked for the whole
                     ' wait, so the label and cursor set above are the only feedback.
-                    Do While statusInventario = 1 Or statusInventario = 2
+                    Do While statusInventario = 1
                         UltimoDataInventarioSPED()
                         Threading.Thread.Sleep(1000)
                     Loop

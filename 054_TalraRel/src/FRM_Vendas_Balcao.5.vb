@@ -457,9 +457,9 @@ cancelaECF:
                         lblAguarde2.Visible = True
                         Application.DoEvents()
                         ' This polls the table once a second on the UI thread until another
-                        ' terminal leaves status 1 or 2. The wait label only shows because of the
+                        ' terminal leaves status 1. The wait label only shows because of the
                         ' DoEvents call before the loop.
-                        While (statusInventario = 1 Or statusInventario = 2)
+                        While (statusInventario = 1)
                             UltimoDataInventarioSPED()
                             System.Threading.Thread.Sleep(1000)
                         End While

@@ -63,10 +63,10 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                     Cursor = Cursors.WaitCursor
                     lblAguarde2.Visible = True
                     Application.DoEvents()
-                    ' Only a status other than 1 or 2 ends this loop. The thread sleeps between
+                    ' Only a status other than 1 ends this loop. The thread sleeps between
                     ' polls, so the form does not repaint until the inventory leaves the running
-                    ' or pending state.
-                    While statusInventario = 1 Or statusInventario = 2
+                    ' state.
+                    While statusInventario = 1
                         UltimoDataInventarioSPED()
                         System.Threading.Thread.Sleep(1000)
                     End While

@@ -481,9 +481,9 @@ Partial Public Class FRM_Vendas_Entrega
                     Application.DoEvents()
 
                     ' Polls once per second on the UI thread and leaves only when the status
-                    ' becomes other than 1 or 2. The screen is repainted only by the single
+                    ' becomes other than 1. The screen is repainted only by the single
                     ' DoEvents above.
-                    While statusInventario = 1 Or statusInventario = 2
+                    While statusInventario = 1
                         UltimoDataInventarioSPED()
                         Sleep(1000)
                     End While

@@ -83,8 +83,8 @@ Partial Public Class Frm_Balcao_Touch
                 ' thread.
                 Application.DoEvents()
                 ' Polls once per second on the UI thread and leaves only when the reread status is
-                ' neither 1 nor 2, so a status 2 left by a failed run also keeps it waiting.
-                While statusInventario = 1 Or statusInventario = 2
+                ' not 1, so a status 2 left by a failed run also ends the wait.
+                While statusInventario = 1
                     UltimoDataInventarioSPED()
                     Threading.Thread.Sleep(1000)
                 End While
