@@ -1664,7 +1664,7 @@ RETAGUARDA:
 
                 End If
             Else
-                Dim Conexao1 As New SqlConnection(StringConnR)
+                Using Conexao1 As New SqlConnection(StringConnR)
                 Dim Comando1 As SqlCommand
                 Comando1 = New SqlCommand(Comando, Conexao1)
                 Dim reader1 As SqlDataReader
@@ -1700,6 +1700,7 @@ RETAGUARDA:
 
                 End If
                 Conexao1.Close()
+                End Using
             End If
             ProcuraCampoBD5 = True
 
