@@ -50,6 +50,33 @@ Public Class UpdateFLITests
     End Sub
 
     <Fact>
+    Public Sub EntradaDeixadaMarcadaPorOutraPassagemNaoSePerde()
+        ' a receipt staged by a till and still flagged deletar=1 by an earlier run that stopped partway
+        File.WriteAllLines(Path.Combine(Ambiente.Pasta, "C:/Ms/SelleRioNet/sellerionet.ini"), {"[Inventario]", "Folha Inventario=1"})
+        Dim hoje = "'" & Today.ToString("yyyy-MM-dd") & "'"
+        Dim inicio = Now.AddSeconds(-1)
+        Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Loja], [NOME LOJA], [usa_fli]) VALUES (" & Loja & ", " & Loja & ", 'LOJA DA FOLHA', 1); " &
+                          "INSERT INTO [Estoque] ([Loja], [Código Produto], [Nome Produto]) VALUES (" & Loja & ", " & Produto & ", 'PRODUTO DA FOLHA'); " &
+                          "INSERT INTO [folha_Inventario_Local] ([codigo_produto], [data], [loja], [venda], [Entrada], [Custo], [deletar]) VALUES (" & Produto & ", " & hoje & ", " & Loja & ", 0, 7, 3.5, 1)")
+        Try
+            ' what the program's run does on the data server (one program per process holds its lock file)
+            Dim cls As New ClassesMisterChefNet.ClasseFuncoesGerais
+            Dim mensagens As New List(Of String)
+            Using Respondendo(AddressOf mensagens.Add)
+                cls.Folha_Inventario_Update_Geral(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
+                cls.CopiaFLI()
+            End Using
+
+            ' the sales step leaves it alone and the receipts step posts it
+            Assert.Empty(mensagens)
+            Assert.Equal(7D, CDec(Ambiente.Consulta("SELECT [entrada] FROM [Folha_Inventario] WHERE [loja] = " & Loja & " AND [data] = " & hoje).Rows(0)(0)))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Folha_Inventario] WHERE [loja] = " & Loja & " OR ([data] = " & hoje & " AND [data_atualizacao] >= '" & inicio.ToString("yyyy-MM-dd HH:mm:ss") & "'); " &
+                              "DELETE FROM [folha_Inventario_Local] WHERE [loja] = " & Loja & "; DELETE FROM [Estoque] WHERE [Loja] = " & Loja & "; DELETE FROM [Lojas] WHERE [Código Loja] = " & Loja)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub NumCaixaRecusaComSuaMensagem()
         ' a till: its MDB server ([Rede MDB]) is not the data server ([Rede])
         Dim ini = Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Misterchefnet.ini")
