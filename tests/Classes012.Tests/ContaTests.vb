@@ -87,4 +87,20 @@ Public Class ContaTests
         Assert.Equal(1.8D, conta.ValorServico)
     End Sub
 
+    <Fact>
+    Public Sub ConsumacaoDeCartoesAgrupadosSemConsumoSomaOMinimoDeCada()
+        Ambiente.Prepara()
+        ' card 9421 (a man, minimum 50) grouped with card 9422 (a woman, minimum 30), nothing consumed
+        Ambiente.Consulta("DELETE FROM [Cartoes Gerados] WHERE [Cartão] IN (9421, 9422); DELETE FROM [Mesas Agrupadas] WHERE [Mesa Principal] = 9421; DELETE FROM [Movimentação] WHERE [Mesa] IN (9421, 9422); " &
+                          "INSERT INTO [Cartoes Gerados] ([Cartão], [Homem], [Valor Consumação Homem], [Valor Consumação Mulher], [consumação], [Valor Consumação]) VALUES (9421, 1, 50, 30, 1, 0), (9422, 0, 50, 30, 1, 0); " &
+                          "INSERT INTO [Mesas Agrupadas] ([Mesa Principal], [Mesa Agrupada]) VALUES (9421, '9422')")
+        Dim cls As New ClasseFuncoesGerais With {.FrmVenda = "Cartão"}
+        Dim devido As Decimal
+        ' as the card screen closes it: grouped minimum, no happy hour now, card without consumption
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() devido = cls.CalculaDIFF_CONSUMO(True, "Cartão", "00:00", "00:00", False, "9421", False, "0", Config.ConexaoDados, 0, 0, True, False, "", True,
+                                                                                            cls.VerificaCartaoComConsumacao("9421"), "fechaConta"))
+        Assert.True(mensagens.Count = 0, String.Join(";", mensagens))
+        Assert.Equal(80D, devido)
+    End Sub
+
 End Class
