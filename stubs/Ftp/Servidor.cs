@@ -51,9 +51,22 @@ namespace Ftp
             IFtpServer servidor = provedor.GetRequiredService<IFtpServer>();
             ManualResetEventSlim ouvindo = new ManualResetEventSlim();
             servidor.ListenerStarted += (s, e) => ouvindo.Set();
-            host.StartAsync(CancellationToken.None).Wait();
+            Task.Run(() => host.StartAsync(CancellationToken.None)).Wait();
             while (!ouvindo.Wait(100) && servidor.Status != FtpServiceStatus.Stopped) { }
-            return host;
+            return new Hospedeiro(host);
+        }
+
+        // the server's start and stop run off the caller's synchronization context: a caller on a
+        // window's thread that waits for them would otherwise hold up their awaits (as Iniciar's start)
+        private class Hospedeiro : IFtpServerHost
+        {
+            private readonly IFtpServerHost host;
+
+            public Hospedeiro(IFtpServerHost host) { this.host = host; }
+
+            public Task StartAsync(CancellationToken cancellationToken) => Task.Run(() => host.StartAsync(cancellationToken));
+
+            public Task StopAsync(CancellationToken cancellationToken) => Task.Run(() => host.StopAsync(cancellationToken));
         }
 
         private class Usuarios : IMembershipProvider, IAccountDirectoryQuery

@@ -45,9 +45,7 @@ Public Class FtpTesteTests
             Assert.Equal(recebido, File.ReadAllBytes(Pasta("C:/LJ0001CX001DT02022026No0008Per01.zip")))
             Assert.Empty(Directory.GetFiles(Path.Combine(raiz, "database/database/96700001")))
         Finally
-            ' the window left WinForms' synchronization context on this thread: the server's stop runs off it,
-            ' as its awaits would wait for this blocked thread
-            Task.Run(Sub() ftp.StopAsync(Threading.CancellationToken.None).Wait()).Wait()
+            ftp.StopAsync(Threading.CancellationToken.None).Wait()
         End Try
     End Sub
 

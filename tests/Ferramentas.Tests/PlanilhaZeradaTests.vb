@@ -11,14 +11,14 @@ Partial Public Class FerramentasTests
         Dim planilha = Path.Combine(Ambiente.Pasta, "C:/Ms/Planilha Estoque.xls")
         Dim site = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/Ftp/site")
         ' started and stopped off this thread, whose WinForms context the server's tasks would wait on
-        Dim ftp = Task.Run(Function() Global.Ftp.Servidor.Iniciar(Path.Combine(Ambiente.Pasta, "ftp019"), 21, "loja", "loja", "usuarioftp", "SENHA_FTP", site)).Result
+        Dim ftp = Global.Ftp.Servidor.Iniciar(Path.Combine(Ambiente.Pasta, "ftp019"), 21, "loja", "loja", "usuarioftp", "SENHA_FTP", site)
         Dim mensagens As List(Of String)
         Try
             Using tela = NovaTela()
                 mensagens = Respondendo(Sub() Item(tela, "btnMenuExcelProdutoBaixaPlanilha").PerformClick())
             End Using
         Finally
-            Task.Run(Sub() ftp.StopAsync(Threading.CancellationToken.None).Wait()).Wait()
+            ftp.StopAsync(Threading.CancellationToken.None).Wait()
         End Try
         Assert.True(File.Exists(planilha), String.Join(" / ", mensagens))
         Assert.Equal(File.ReadAllBytes(Path.Combine(site, "database/96700001/MisterChef/Planilha Estoque.xls")), File.ReadAllBytes(planilha))

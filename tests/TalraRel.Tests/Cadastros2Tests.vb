@@ -554,12 +554,12 @@ Public Class Cadastros2Tests
         Dim diretorio = Licenca_DiretorioSite
         Licenca_DiretorioSite = "TESTEI27"
         ' started and stopped off this thread, whose WinForms context the server's tasks would wait on
-        Dim ftp = Task.Run(Function() Global.Ftp.Servidor.Iniciar(raiz, 21, "loja", "loja")).Result
+        Dim ftp = Global.Ftp.Servidor.Iniciar(raiz, 21, "loja", "loja")
         Dim mensagens As List(Of String)
         Try
             mensagens = Respondendo(Sub() FuncoesDados.TelaImportaCliente(False))
         Finally
-            Task.Run(Sub() ftp.StopAsync(Threading.CancellationToken.None).Wait()).Wait()
+            ftp.StopAsync(Threading.CancellationToken.None).Wait()
             Licenca_DiretorioSite = diretorio
         End Try
         Assert.False(IO.File.Exists(IO.Path.Combine(pastaLoja, "LJ00000001Clientes.zip")), String.Join(" / ", mensagens))
@@ -588,12 +588,12 @@ Public Class Cadastros2Tests
         IO.File.AppendAllLines(IO.Path.Combine(Ambiente.Pasta, "C:/Ms/dravedex/dravedex.ini"), {"[FTP]", "Site=127.0.0.1", "Usuario=loja", "Senha=loja"})
         Dim diretorio = Licenca_DiretorioSite
         Licenca_DiretorioSite = "TESTEI27"
-        Dim ftp = Task.Run(Function() Global.Ftp.Servidor.Iniciar(raiz, 21, "loja", "loja")).Result
+        Dim ftp = Global.Ftp.Servidor.Iniciar(raiz, 21, "loja", "loja")
         Dim mensagens As List(Of String)
         Try
             mensagens = Respondendo(Sub() FuncoesDados.TelaImportaProduto(False))
         Finally
-            Task.Run(Sub() ftp.StopAsync(Threading.CancellationToken.None).Wait()).Wait()
+            ftp.StopAsync(Threading.CancellationToken.None).Wait()
             Licenca_DiretorioSite = diretorio
         End Try
         Assert.False(IO.File.Exists(IO.Path.Combine(pastaLoja, "LJ00000001.zip")), String.Join(" / ", mensagens))

@@ -95,7 +95,7 @@ Public Class Fiscal3Tests
         Directory.CreateDirectory(Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Dados"))
         Dim site = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/Ftp/site")
         ' started and stopped off this thread, whose WinForms context the server's tasks would wait on
-        Dim ftp = Task.Run(Function() Global.Ftp.Servidor.Iniciar(Path.Combine(Ambiente.Pasta, "ftp107"), 21, "loja", "loja", "FTP_USER", "FTP_PASSWORD", site)).Result
+        Dim ftp = Global.Ftp.Servidor.Iniciar(Path.Combine(Ambiente.Pasta, "ftp107"), 21, "loja", "loja", "FTP_USER", "FTP_PASSWORD", site)
         Dim primeira, segunda As List(Of String)
         Dim tabela As DataTable
         Try
@@ -103,7 +103,7 @@ Public Class Fiscal3Tests
             tabela = Ambiente.Consulta("SELECT [CODIGO], [NacionalFederal], [Versao] FROM [OlhoNoImpostoNova] ORDER BY [CODIGO]")
             segunda = Mensagens(Sub() FuncoesDados.TelaAtualizaLeiOlhoNoImposto())
         Finally
-            Task.Run(Sub() ftp.StopAsync(Threading.CancellationToken.None).Wait()).Wait()
+            ftp.StopAsync(Threading.CancellationToken.None).Wait()
             Ambiente.Consulta("DELETE FROM [OlhoNoImpostoNova]")
         End Try
         Assert.True(primeira.Count = 0, String.Join(" / ", primeira))
