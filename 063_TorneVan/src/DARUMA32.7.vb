@@ -62,8 +62,9 @@ Partial Module DARUMA32
                     Return False
                 End If
 
-                Return True
             Next
+
+            Return True
         Else
             iRet = 0
             iRet = iCNFAbrirPadrao_ECF_Daruma()
@@ -163,6 +164,7 @@ Retornar:
 
             iRet = 0
             iRet = eAcionarGuilhotina_ECF_Daruma("1")
+            ret_retornar = GetDefaultReturn()
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -405,7 +407,7 @@ Retornar:
             vias = CInt(ComCLS.ReadConfig("TEF Padrao", "Vias", "1", "C:\ms\misterchefnet\misterchefnet.ini"))
             via = 0
             posCorte = 1
-            linhasCorte = CInt(Mid(LinhaCorte, posCorte, InStr(Mid(Texto, posCorte), ",") - 1))
+            linhasCorte = CInt(Mid(LinhaCorte, posCorte, InStr(Mid(LinhaCorte, posCorte), ",") - 1))
 
             ' Each pass copies one line until the current copy holds linhasCorte lines, then moves
             ' to the next copy.
@@ -431,7 +433,7 @@ Retornar:
                                 linha = 1
                                 posLinha = 1
                                 posCorte = 1
-                                linhasCorte = CInt(Mid(LinhaCorte, posCorte, InStr(Mid(Texto, posCorte), ",") - 1))
+                                linhasCorte = CInt(Mid(LinhaCorte, posCorte, InStr(Mid(LinhaCorte, posCorte), ",") - 1))
                             Else
                                 Exit Do
                             End If
@@ -495,9 +497,9 @@ Retornar:
             primeiraVia = sb.ToString()
             sb.Clear()
 
-            ' Starts at the marker line itself. "(Sitef)" is matched case-sensitively here, while
-            ' an Auttar marker in any case ends the loop at once, leaving only a blank line.
-            For idxFim = idxInicio To linhasSitef.Length - 1
+            ' Starts on the line after the marker. "(Sitef)" is matched case-sensitively here, while
+            ' an Auttar marker in any case ends the loop.
+            For idxFim = idxInicio + 1 To linhasSitef.Length - 1
                 If Not linhasSitef(idxFim).Contains("(Sitef)") And Not linhasSitef(idxFim).ToUpper().Contains("AUTTAR") Then
                     sb.AppendLine(linhasSitef(idxFim))
                 Else
