@@ -406,11 +406,13 @@ Partial Module DARUMA32
                                 iTotalLinhas = iTotalLinhas + 1
                             Loop
 
-                            ' When a chunk comes back empty, the Daruma close runs directly and
-                            ' the chunk loop for this copy ends; with two copies this runs twice.
+                            ' When a chunk comes back empty, the chunk loop for this copy ends; the
+                            ' Daruma close runs directly only after the last copy.
                             If RetornoDados = "" Then
                                 iRet = 0
-                                iRet = DeclaracoesDaruma.iCCDFechar_ECF_Daruma()
+                                If dRet = ViasTEF Then
+                                    iRet = DeclaracoesDaruma.iCCDFechar_ECF_Daruma()
+                                End If
                                 Exit While
                             End If
 
