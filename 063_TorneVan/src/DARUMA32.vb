@@ -127,7 +127,7 @@ Partial Module DARUMA32
                 Exit Function
             End If
 
-            If Data_Movimento = "00/00/00" Then
+            If Data_Movimento = "00/00/0000" Then
                 Exit Function
             End If
 
@@ -152,7 +152,7 @@ Partial Module DARUMA32
 
             ' Zero rows for this ECF and series in the current month means no monthly reading has
             ' been recorded yet, so the previous month's memory reading is run below.
-            If ComCLS.ProcuraCampoBD1("Valor", ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "SELECT COUNT([Nº ECF Estabelecimento]) as [Valor] FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & crtTexto(Right(Numero_Caixa, 3)) & " AND [Nº Serie ECF] = " & crtTexto(SerieECF) & " AND MONTH([Data Operação]) = " & crtNumero(Now.Month), False, True) Then
+            If ComCLS.ProcuraCampoBD1("Valor", ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "SELECT COUNT([Nº ECF Estabelecimento]) as [Valor] FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & crtTexto(Right(Numero_Caixa, 3)) & " AND [Nº Serie ECF] = " & crtTexto(SerieECF) & " AND MONTH([Data Operação]) = " & crtNumero(Now.Month) & " AND YEAR([Data Operação]) = " & crtNumero(Now.Year), False, True) Then
                 If CDbl2(ComCLS.Retorno1) = 0 Then
 
                     Dim PDia As String = 1, DataInicial As String = "", DataFinal As String = "", Mesx, Ano As String
@@ -226,7 +226,7 @@ Partial Module DARUMA32
                                         "SELECT * FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & crtTexto(Right(Numero_Caixa, 3)) & " AND [Nº Serie ECF] = " & crtTexto(SerieECF) & " ORDER BY [Data Movimento] DESC", False)
 
 
-            Dim RetMesA As Boolean = True
+            Dim RetMesA As Boolean = False
 
             ' With no earlier row, counting starts at COO 1 and a TG of 0.
             If ComCLS.Retorno1 = "" Then
