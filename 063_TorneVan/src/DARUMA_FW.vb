@@ -135,11 +135,11 @@ Module DARUMA_FW
                 pErro = "Arquivo DarumaFrameWork.xml não encontrado no diretório de sistema (" + Diret + ")."
                 Exit Function
             Else
-                sw = New System.IO.StreamWriter(arqIniFile2, True)
-                sw.AutoFlush = True
                 sr = New System.IO.StreamReader(arqIniFile, System.Text.Encoding.UTF8)
                 Dim str As String
                 str = sr.ReadToEnd()
+                sw = New System.IO.StreamWriter(arqIniFile2, False)
+                sw.AutoFlush = True
                 ' Plain text replacement, so a value only changes when it follows the opening tag
                 ' directly with no spaces in between.
                 str = Replace(str, "<ControleAutomatico>0", "<ControleAutomatico>1")
