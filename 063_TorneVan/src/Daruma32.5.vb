@@ -466,7 +466,7 @@ Partial Module DARUMA32
 
                 Dim tx As String = Nullo
 
-                Dim ArqLeitor As New System.IO.StreamReader(caminho)
+                Using ArqLeitor As New System.IO.StreamReader(caminho)
 
                 Dim j As Integer = 0
                 Dim QtdLinhasImpressa As Integer = 0
@@ -477,8 +477,8 @@ Partial Module DARUMA32
 
                         Dim auxLINHA As String = ArqLeitor.ReadLine()
 
-                        ' A blank or missing line ends the current chunk early.
-                        If auxLINHA = "" Then
+                        ' A missing line (end of file) ends the current chunk early.
+                        If auxLINHA Is Nothing Then
                             Exit For
                         End If
 
@@ -531,6 +531,7 @@ Partial Module DARUMA32
                 End If
 
                 ArqLeitor.Close()
+                End Using
                 DarumaImprimeRelatorioGerencialECF = True
                 Exit Function
             End If
@@ -642,8 +643,10 @@ Partial Module DARUMA32
             ' leaving 31 for aplTexto1.
             iRet = regAlterarValor_Daruma("ECF\MensagemApl1", Mid("Aplicativo:" & aplTexto1, 1, 42))
 
-            iRet = 0
-            iRet = regAlterarValor_Daruma("ECF\MensagemApl2", Mid(aplTexto2, 1, 42))
+            If iRet = 1 Then
+                iRet = 0
+                iRet = regAlterarValor_Daruma("ECF\MensagemApl2", Mid(aplTexto2, 1, 42))
+            End If
 
             If iRet <> 1 Then
                 ' With Erro False, a failure returns False without calling DarumaRetornoECF.
