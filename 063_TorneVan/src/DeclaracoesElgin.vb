@@ -465,7 +465,7 @@ Public Class DeclaracoesElgin
     End Function
 
     <DllImport("Elgin.dll")> _
-    Public Shared Function Elgin_InicioFimGTsMFD(ByVal cGTIni As Object, ByVal cGTFim As StringBuilder) As Short
+    Public Shared Function Elgin_InicioFimGTsMFD(ByVal cGTIni As StringBuilder, ByVal cGTFim As StringBuilder) As Short
     End Function
 
     <DllImport("Elgin.dll")> _
