@@ -42,7 +42,7 @@ Public Class FRM_CountDown
 
                 _horaoOficialAux = _horaOficial.Subtract(HoraCorrigida)
 
-                diferencaTempo = TimeSpan.FromMinutes(65 - (_horaoOficialAux.Minutes))
+                diferencaTempo = TimeSpan.FromMinutes(65 - (_horaoOficialAux.TotalMinutes))
                 modelo = objFiscais.ComCLS.VerificaModeloECF()
 
                 dataECF = ""
@@ -62,7 +62,7 @@ Public Class FRM_CountDown
                 Registry.CurrentUser.SetValue("HORARIO_VERAO", _horaOficial)
             End If
 
-            m_TargetDT = DateTime.Now.Add(diferencaTempo)
+            m_TargetDT = _horaOficial.Add(diferencaTempo)
 
             tmrCountdown.Start()
 
