@@ -261,7 +261,6 @@ Public Class HorarioVerao
 
                 'Verifica se tem Redução Z Pendente e emite a mesma
                 If TemReducaoZPendente Then HorarioVerao.EmiteReducaoZ(m_modeloECF)
-            End If
 
 
             'Inicia a contagem regressiva.
@@ -274,6 +273,7 @@ Public Class HorarioVerao
             'Se estiver ok valida a mudança de horário
             If HorarioVerao.AlteraHoraVeraoECF(m_modeloECF, False) Then
                 MessageBox.Show("Horário de verão desativado com sucesso!", "Horário de Verão", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            End If
             End If
         Catch ex As Exception
             processouErro = True
@@ -841,7 +841,7 @@ Public Class HorarioVerao
     ''' </summary>
     Private Shared Function AlteraHoraVeraoECF(ByVal modeloECF As String, ByVal habilitar As Boolean) As Boolean
         Select Case modeloECF
-            Case "BEMATECH", "BEMATECH MP20", "BEMATECH MP25", "BEMATECH MP2000", "BEMATECH RESTAURANTE", "BEMATECH MP4200"
+            Case "BEMATECH", "BEMATECH MP20", "BEMATECH MP25", "BEMATECH MP2000", "BEMATECH MP4000", "BEMATECH RESTAURANTE", "BEMATECH MP4200"
                 Dim iRetorno As Integer = 0
                 Dim ConfigConvenio As Integer = 0
 
