@@ -131,12 +131,12 @@ Partial Public Class ClassesFiscais
                     ' to the end of the function with the result set to True.
                     If ClassesZPM.ZPMImprimeValeECF(TipoContraVale, ValorECF) Then
                         ContraValeImprimeECF = True
-                        RetornoTexto = ClassesSweda.ExibeRetorno
+                        RetornoTexto = ClassesZPM.ExibeRetorno
 
                         Return True
                     Else
 
-                        RetornoErro = ClassesSweda.ExibeErro
+                        RetornoErro = ClassesZPM.ExibeErro
 
                         Return False
                     End If
@@ -485,7 +485,7 @@ Partial Public Class ClassesFiscais
 
                     ' Elgin also needs the port opened first.
                     If Not AbrePortaECF(ModeloECF, PortaECF) Then
-                        RetornoErro = ClassesEpson.ExibeErro
+                        RetornoErro = _ecfElgin.ExibeErro
                         Return False
                     End If
 
