@@ -207,6 +207,8 @@ Partial Public Class FRM_Monitor
         indexCondiment += 1
       Next
 
+      If Condimento.Length Mod Tamanho = 0 Then Exit Function
+
       xmlCondiment = xmlCondiment & "<Condiment>" & vbNewLine
       xmlCondiment = xmlCondiment & "<ID>" & indexCondiment & "</ID>" & vbNewLine
       xmlCondiment = xmlCondiment + "<TransType>" + IIf(itemCancelado, "3", "1") + "</TransType>" + vbNewLine
@@ -329,10 +331,10 @@ Partial Public Class FRM_Monitor
           xml += "</Category>" 'fecha a categoria
         End If
         'abre categoria
-        xml += "<Category Name='" & Trim(classificacao) & "' BG='0' FG='0' PrimaryStation='' SlaveStation=''>"
+        xml += "<Category Name='" & System.Security.SecurityElement.Escape(Trim(classificacao)) & "' BG='0' FG='0' PrimaryStation='' SlaveStation=''>"
 adicionaProduto:
         xml += _
-          "<Item Name='" & Trim(ComCls.ProperCase(dt.Tables(0).Rows(i)("Nome Produto"), True)) & "' " & _
+          "<Item Name='" & System.Security.SecurityElement.Escape(Trim(ComCls.ProperCase(dt.Tables(0).Rows(i)("Nome Produto"), True))) & "' " & _
           "PrimaryStation='" & dt.Tables(0).Rows(i)("PrimaryStation") & "' " & _
           "SlaveStation='" & dt.Tables(0).Rows(i)("SlaveStation") & "' " & _
           "PrepTime='' PrepFactor=''/>"
@@ -341,8 +343,8 @@ adicionaProduto:
 
       xml += "</Filter>"
 
-      ' Every single quote in the text, including any inside names, becomes a double quote when
-      ' written.
+      ' Every single quote used as an attribute delimiter becomes a double quote when written;
+      ' names are escaped beforehand.
       If ComCls.WriteFileIO(kdsCaminhoCardapio & kdsNomeXMLCardapio, xml.Replace("'", Chr(34)), True) = False Then
         Return False
       End If
