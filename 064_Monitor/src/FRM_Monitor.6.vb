@@ -113,7 +113,7 @@ Partial Public Class FRM_Monitor
 
                             ' A cancelled item is sent with TransType 3 and a "*" before its name.
                             ' Its colours come from the SQL query (bg 35, fg 0).
-                            If retorno.Tables(0).Rows(i)("ItemCancelado") Then
+                            If Not IsDBNull(retorno.Tables(0).Rows(i)("ItemCancelado")) AndAlso retorno.Tables(0).Rows(i)("ItemCancelado") Then
                                 orderinfoXML &= "<TransType>3</TransType>" & vbCrLf
                                 orderinfoXML &= "<Name> *" & xmlName(Trim(Modulo.ComCls.ProperCase(retorno.Tables(0).Rows(i)("Nome Produto"), True)), retorno.Tables(0).Rows(i)("1/3"), retorno.Tables(0).Rows(i)("Pesavel")) & "</Name>" & vbCrLf
                             Else
@@ -137,7 +137,7 @@ Partial Public Class FRM_Monitor
                             ' lines.
                             If Not retorno.Tables(0).Rows(i)("1/3") And Not retorno.Tables(0).Rows(i)("Pesavel") Then
                                 If Trim(retorno.Tables(0).Rows(i)("Observação")) <> "" Then
-                                    orderinfoXML &= xmlCondiment(">>" & Modulo.ComCls.ProperCase(retorno.Tables(0).Rows(i)("Observação"), True), 11, xmlBG(retorno.Tables(0).Rows(i)("BG")), xmlFG(retorno.Tables(0).Rows(i)("FG")), retorno.Tables(0).Rows(i)("ItemCancelado"))
+                                    orderinfoXML &= xmlCondiment(">>" & Modulo.ComCls.ProperCase(retorno.Tables(0).Rows(i)("Observação"), True), 11, xmlBG(retorno.Tables(0).Rows(i)("BG")), xmlFG(retorno.Tables(0).Rows(i)("FG")), Not IsDBNull(retorno.Tables(0).Rows(i)("ItemCancelado")) AndAlso retorno.Tables(0).Rows(i)("ItemCancelado"))
                                 End If
                             End If
 
@@ -148,7 +148,7 @@ Partial Public Class FRM_Monitor
                                 ' This relies on the ORDER BY keeping those rows next to each
                                 ' other.
                                 For j = i To retorno.Tables(0).Rows.Count - 1
-                                    orderinfoXML &= xmlCondiment(Trim(xmlQuantity(retorno.Tables(0).Rows(j)("Quantidade"), True, False) & Space(1) & Modulo.ComCls.ProperCase(retorno.Tables(0).Rows(j)("Nome Produto"), True) & Space(1) & ">>" & Modulo.ComCls.ProperCase(retorno.Tables(0).Rows(j)("Observação"), True)), 11, xmlBG(retorno.Tables(0).Rows(j)("BG")), xmlFG(retorno.Tables(0).Rows(j)("FG")), retorno.Tables(0).Rows(j)("ItemCancelado"))
+                                    orderinfoXML &= xmlCondiment(Trim(xmlQuantity(retorno.Tables(0).Rows(j)("Quantidade"), True, False) & Space(1) & Modulo.ComCls.ProperCase(retorno.Tables(0).Rows(j)("Nome Produto"), True) & Space(1) & ">>" & Modulo.ComCls.ProperCase(retorno.Tables(0).Rows(j)("Observação"), True)), 11, xmlBG(retorno.Tables(0).Rows(j)("BG")), xmlFG(retorno.Tables(0).Rows(j)("FG")), Not IsDBNull(retorno.Tables(0).Rows(j)("ItemCancelado")) AndAlso retorno.Tables(0).Rows(j)("ItemCancelado"))
 
                                     If j <> i Then
                                         ultimoItem += retorno.Tables(0).Rows(j)("Contador Unico") & ","
@@ -173,7 +173,7 @@ Partial Public Class FRM_Monitor
                             End If
 
                             If Not retorno.Tables(0).Rows(i)("1/3") And retorno.Tables(0).Rows(i)("Pesavel") Then
-                                orderinfoXML &= xmlCondiment(Trim(xmlQuantity(retorno.Tables(0).Rows(i)("Quantidade"), True, False) & Space(1) & Modulo.ComCls.ProperCase(retorno.Tables(0).Rows(i)("Nome Produto"), True) & Space(1) & ">>" & Modulo.ComCls.ProperCase(retorno.Tables(0).Rows(i)("Observação"), True)), 11, xmlBG(retorno.Tables(0).Rows(i)("BG")), xmlFG(retorno.Tables(0).Rows(i)("FG")), retorno.Tables(0).Rows(i)("ItemCancelado"))
+                                orderinfoXML &= xmlCondiment(Trim(xmlQuantity(retorno.Tables(0).Rows(i)("Quantidade"), True, False) & Space(1) & Modulo.ComCls.ProperCase(retorno.Tables(0).Rows(i)("Nome Produto"), True) & Space(1) & ">>" & Modulo.ComCls.ProperCase(retorno.Tables(0).Rows(i)("Observação"), True)), 11, xmlBG(retorno.Tables(0).Rows(i)("BG")), xmlFG(retorno.Tables(0).Rows(i)("FG")), Not IsDBNull(retorno.Tables(0).Rows(i)("ItemCancelado")) AndAlso retorno.Tables(0).Rows(i)("ItemCancelado"))
                             End If
 
                             ' This is reset before the next item's condiments are written.
@@ -222,6 +222,7 @@ Partial Public Class FRM_Monitor
                         orderinfoXML = ""
                         ultimoItem = ""
                         entrada = ""
+                        ultimaMesa = ""
 
                         ' This waits 2 seconds after each order file is written, and after each
                         ' row in kitchen mode.
