@@ -29,8 +29,8 @@ Partial Public Class FRM_Monitor
             ' Holds the slot number for the current row, from 1 to 18 while rows are being placed.
             Dim i As Long
 
-            Dim leitor As SqlClient.SqlDataReader
-            Dim conexao As SqlClient.SqlConnection
+            Dim leitor As SqlClient.SqlDataReader = Nothing
+            Dim conexao As SqlClient.SqlConnection = Nothing
 
             Try
                 ' This runs before the connection is created, so every row written below goes onto
@@ -633,6 +633,8 @@ Partial Public Class FRM_Monitor
                 ok = True
 
             Catch ex As Exception
+                If leitor IsNot Nothing AndAlso leitor.IsClosed = False Then leitor.Close()
+                If conexao IsNot Nothing Then conexao.Close()
                 ' Errors are shown to the user and not rethrown, so the caller only sees False.
                 ' The message box blocks, so tempoOff(False) in the Finally runs only after the
                 ' user dismisses it.
