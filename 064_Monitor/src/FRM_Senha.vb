@@ -107,6 +107,7 @@ Public Class FRM_Senha
     ''' while a tick is still in progress.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Dim blnFecha As Boolean = False
         Try
 
             Timer1.Enabled = False
@@ -120,6 +121,7 @@ Public Class FRM_Senha
 
             If ControleTeclado1.ExibeValor <> "" And ControleTeclado1.ExibeValor2 <> "" Then
                 BotaoOK()
+                blnFecha = ClasseFuncoesGerais.AcessoPermitido
                 Exit Sub
             End If
 
@@ -133,6 +135,7 @@ Public Class FRM_Senha
 
                 Else
 
+                    blnFecha = True
                     Me.Close()
 
                     Exit Sub
@@ -144,7 +147,7 @@ Public Class FRM_Senha
         Catch ex As Exception
 
         Finally
-            Timer1.Enabled = True
+            If Not blnFecha Then Timer1.Enabled = True
         End Try
     End Sub
 
