@@ -137,7 +137,7 @@ Module Modulo
                 If ComCls.RetornaMasterPassword(Password) = False Then
                     sTentativaUser += 1
                     MsgBox("Acesso negado !", MsgBoxStyle.Exclamation, ClassesSelleRioNet.Configuracoes.Config.paf_nome)
-                    If abertura And sTentativaUser = 3 Then
+                    If abertura And sTentativaUser >= 3 Then
                         End
                     End If
 
@@ -151,7 +151,7 @@ Module Modulo
                 If seguranca.CriptografaSelleRio(ComCls.Retorno1.Trim, False).ToUpper <> Password.ToUpper Then
                     sTentativaUser += 1
                     MsgBox("Acesso negado !", MsgBoxStyle.Exclamation, ClassesSelleRioNet.Configuracoes.Config.paf_nome)
-                    If abertura And sTentativaUser = 3 Then
+                    If abertura And sTentativaUser >= 3 Then
                         End
                     End If
                     Return False
@@ -275,7 +275,7 @@ Module Modulo
                     If tipo = Nothing Then
                         ClassesSelleRioNet.Configuracoes.Config.ConfigUsuarioCodigoProvisorio = operador
                         ClassesSelleRioNet.Configuracoes.Config.ConfigUsuarioNomeProvisorio = usuario
-                        Return False
+                        Return True
                     End If
 
                     If Not ComCls.acessoConfirma("ENTRADA", operador, 1, sIncluir, sGravar, sExcluir, sVisualizar, False) And _
@@ -321,6 +321,7 @@ Loop1:
             Acess.FrmOperacao = acesso
             Acess.FrmClose = fecha
             Acess.ShowDialog()
+            Acess.Dispose()
 
             Select Case ClassesSelleRioNet.ClasseFuncoesGerais.AcessoPermitido = True
                 Case True
