@@ -421,6 +421,8 @@ Public Class FRM_Principal
 
                 For C2 As Integer = 0 To dsO.Tables(0).Rows.Count - 1
 
+                    FrmClearP()
+
                     '' Informação de Taxa de Entrega
                     If Not IsDBNull(dsO.Tables(0).Rows(C2)("Data Entrega")) Then itemEntregaData = dsO.Tables(0).Rows(C2)("Data Entrega")
                     If Not IsDBNull(dsO.Tables(0).Rows(C2)("Retirada Balcão")) Then itemRetirada = dsO.Tables(0).Rows(C2)("Retirada Balcão")  '' Tipo de Entrega (Pedido)
@@ -467,9 +469,9 @@ Public Class FRM_Principal
 
                         If Not ComCLS.CampoOptional(ConexaoRaizInver, "SELECT DISTINCT MESA,[Nº Cupom Entrega]  FROM  [Movimentação]  where [Nº Cupom Entrega central] = " & C_numCampo(CupomNumero, False), AtualizacaoInvert, True, "Mesa", "Nº Cupom Entrega") Then Return False
 
-                        ' If no target row carries this central cupom, the method returns at once.
-                        ' The remaining rows keep their flag and wait for a later pass.
-                        If String.IsNullOrEmpty(ComCLS.Retorno2) Then Return True
+                        ' If no target row carries this central cupom, the row is skipped.
+                        ' It keeps its flag and waits for a later pass.
+                        If String.IsNullOrEmpty(ComCLS.Retorno2) Then Continue For
 
                         itemCupomNumeroLocal = ComCLS.Retorno2
                         LojaDestino = Nothing
@@ -1177,6 +1179,7 @@ Recomeca:
 
             ' A separate connection used only for the client lookup and update below. All other
             ' writes go through ComCLS helpers.
+            If ConexaoLocal IsNot Nothing Then ConexaoLocal.Dispose()
             ConexaoLocal = New SqlConnection(Config.ConexaoDados)
 
             ConexaoLocal.Open()
@@ -1261,11 +1264,11 @@ Recomeca:
                 End If
 
                 ' The first row always runs the client status check. A later row skips it when its
-                ' client code equals the previous row's, because the lock taken for that client is
-                ' still held. This depends on query 1 ordering rows by cupom, so one order's rows
+                ' client code and cupom equal the previous row's, because the lock taken for that
+                ' order is still held. This depends on query 1 ordering rows by cupom, so one order's rows
                 ' sit together.
                 If C_dblCampo(C1) = 0 Then
-                ElseIf C_dblCampo(itemCliente) = C_dblCampo(dsC.Tables(0).Rows(C1 - 1)("Código Cliente")) Then
+                ElseIf C_dblCampo(itemCliente) = C_dblCampo(dsC.Tables(0).Rows(C1 - 1)("Código Cliente")) AndAlso C_dblCampo(CupomNumero) = C_dblCampo(dsC.Tables(0).Rows(C1 - 1)("Nº Cupom Entrega")) Then
                     'nao mudou o consumidor
                     GoTo MesmoCliente
                 End If
@@ -1436,7 +1439,7 @@ MesmoCliente:
 
 
                 ' The answer decides whether the internal order is printed further down.
-                If ComCLS.CampoOptional(Config.ConexaoDados, "SELECT [Código Produto] FROM [Movimentação] WHERE [Mesa] = " & C_numCampo(NumeroMesa, False) & " AND [Encerrado] = 0 OR [Impresso Pendente] = 1", False, False, "Código Produto") Then
+                If ComCLS.CampoOptional(Config.ConexaoDados, "SELECT [Código Produto] FROM [Movimentação] WHERE [Mesa] = " & C_numCampo(NumeroMesa, False) & " AND ([Encerrado] = 0 OR [Impresso Pendente] = 1)", False, False, "Código Produto") Then
                     FrmNullo()
                     sqlJaPerguntou = True
                 Else
@@ -1664,19 +1667,17 @@ MesmoCliente:
                     Return False
                 End If
 
+                'Atualizando fração do pedido
+                If ExecucaoOp = True Then
+                    If Not AtualizaFracaoMovimentacaoLocal(itemNumeroNovo) Then Return False
+                    ExecucaoOp = False
+                End If
+
                 '' APAGA VARIAVEIS NAO COMPARTILHADAS
                 FrmNullo()
                 FrmClear()
 
             Next
-
-            'Atualizando fração local
-            If ExecucaoOp = True Then
-                ' This runs once, after the loop, with itemNumeroNovo. That variable holds the
-                ' central cupom of the last item sold in this pass.
-                If Not AtualizaFracaoMovimentacaoLocal(itemNumeroNovo) Then Return False
-                ExecucaoOp = False
-            End If
 
             '' Apaga variaveis não compartilhadas
             If Not ZeraConsulta(dsC) Then
@@ -1690,6 +1691,8 @@ MesmoCliente:
             ComCLS.cErro.GravaLogErro(ex, Me, , False)
 
         Finally
+
+            If ConexaoLocal IsNot Nothing Then ConexaoLocal.Dispose()
 
             ' Every Return False and every exception inside the Try reaches this block. It
             ' releases the client lock and sets Capturado back to 0 for the current central cupom,
@@ -1777,7 +1780,7 @@ MesmoCliente:
                 If Not IsDBNull(retorno.Tables(0).Rows(C3)("Código Produto")) Then Produtos = retorno.Tables(0).Rows(C3)("Código Produto")
                 If Not IsDBNull(retorno.Tables(0).Rows(C3)("Quantidade")) Then itemQuantidade = retorno.Tables(0).Rows(C3)("Quantidade")
                 If QuantidadeProduto.IndexOf("/") <> -1 Then QuantidadeProduto = ComCLS.ConverteQTDE(QuantidadeProduto, C3 = 0)
-                If Not ComCLS.VendaEspecialInsert(Config.ConexaoDados, NumeroMesa, Produtos, -1 * (C_dblCampo(itemQuantidade) * C_dblCampo(itemQuantidade)), ContadorIntProd, Config.TerminalNumero, False, True, CupomNumero) Then
+                If Not ComCLS.VendaEspecialInsert(Config.ConexaoDados, NumeroMesa, Produtos, C_dblCampo(itemQuantidade), ContadorIntProd, Config.TerminalNumero, False, True, CupomNumero) Then
                     resultado = False
                     Exit Function
                 End If
