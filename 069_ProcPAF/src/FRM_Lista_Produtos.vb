@@ -18,6 +18,7 @@ Public Class FRM_Lista_Produtos
     Private SelecaoBusca As String
     Private NomeColuna As String
     Private FiltraBusca As String
+    Private FocoInicialDefinido As Boolean
 
     Private Sub FRM_Lista_Produtos_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
@@ -43,6 +44,7 @@ Public Class FRM_Lista_Produtos
         Try
 
             TextoSelecionado = Nothing
+            FocoInicialDefinido = False
             Propriedades.ArmazenaCodigoCardapio = Nothing
 
             If Not ProdutosInsumos Then
@@ -68,6 +70,10 @@ Public Class FRM_Lista_Produtos
 
             If TipoBusca = "Inventario" Then
                 SelecaoBusca = "SELECT DISTINCT([Subgrupo]) FROM [Estoque] WHERE [Loja] = " & ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja & " AND ([Produto Composto] = 0 OR ([Produto Composto] = 1 AND Processado = 1)) ORDER BY [Subgrupo]"
+            End If
+
+            If TipoBusca = "Cardápio Fracionados" Then
+                SelecaoBusca = "SELECT DISTINCT([Subgrupo]) FROM [Estoque] WHERE [Loja] = " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja) & " AND [Não Exibir no Cardápio] = 0 AND [Permitir Venda Fracionada] = 1 ORDER BY [Subgrupo]"
             End If
 
             If Carrega_Grade(SelecaoBusca) = False Then
@@ -343,16 +349,20 @@ Public Class FRM_Lista_Produtos
                     IndiceCb = Me.cbTipoBusca.SelectedIndex
                 End If
 
+                If IndiceCb <> 5 Then
+                    FiltraBusca = " And "
+                End If
+
                 If TipoBusca = "Cardápio Fracionados" Then
                     Select Case IndiceCb
                         Case 0
                             SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Código Produto]=" & Conversoes.Converters.Formata_Numerico_Dados(Me.txtBuscaRapida.Text) & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja) & " And [Não exibir no cardápio]= 0 and [Permitir Venda Fracionada]=1"
                         Case 1
-                            SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Nome Produto] like '%" & Replace(Conversoes.Converters.Formata_Numerico_Dados(Me.txtBuscaRapida.Text), "'", "''") & "%'" & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja) & " And [Não exibir no cardápio]= 0 and [Permitir Venda Fracionada]=1"
+                            SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Nome Produto] like '%" & Replace(Me.txtBuscaRapida.Text, "'", "''") & "%'" & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja) & " And [Não exibir no cardápio]= 0 and [Permitir Venda Fracionada]=1"
                         Case 2
-                            SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Grupo] like '%" & Replace(Conversoes.Converters.Formata_Numerico_Dados(Me.txtBuscaRapida.Text), "'", "''") & "%'" & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja) & " And [Não exibir no cardápio]= 0 and [Permitir Venda Fracionada]=1"
+                            SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Grupo] like '%" & Replace(Me.txtBuscaRapida.Text, "'", "''") & "%'" & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja) & " And [Não exibir no cardápio]= 0 and [Permitir Venda Fracionada]=1"
                         Case 3
-                            SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Subgrupo] like '%" & Replace(Conversoes.Converters.Formata_Numerico_Dados(Me.txtBuscaRapida.Text), "'", "''") & "%'" & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja) & " And [Não exibir no cardápio]= 0 and [Permitir Venda Fracionada]=1"
+                            SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Subgrupo] like '%" & Replace(Me.txtBuscaRapida.Text, "'", "''") & "%'" & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja) & " And [Não exibir no cardápio]= 0 and [Permitir Venda Fracionada]=1"
                         Case 5
                             SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where " & Replace(FiltraBusca, "And (", "(") & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja) & " And [Não exibir no cardápio]= 0 and [Permitir Venda Fracionada]=1"
                     End Select
@@ -391,20 +401,22 @@ Public Class FRM_Lista_Produtos
                     FiltraBusca = " And ([Produto Composto] = 0 OR ([Produto Composto] = 1 AND Processado = 1)) And "
                 End If
 
+                If TipoBusca <> "Cardápio Fracionados" OrElse IndiceCb = 4 Then
                 Select Case IndiceCb
                     Case 0
                         SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Código Produto]=" & Conversoes.Converters.Formata_Numerico_Dados(Me.txtBuscaRapida.Text) & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja)
                     Case 1
-                        SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Nome Produto] like '%" & Replace(Conversoes.Converters.Formata_Numerico_Dados(Me.txtBuscaRapida.Text), "'", "''") & "%'" & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja)
+                        SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Nome Produto] like '%" & Replace(Me.txtBuscaRapida.Text, "'", "''") & "%'" & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja)
                     Case 2
-                        SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Grupo] like '%" & Replace(Conversoes.Converters.Formata_Numerico_Dados(Me.txtBuscaRapida.Text), "'", "''") & "%'" & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja)
+                        SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Grupo] like '%" & Replace(Me.txtBuscaRapida.Text, "'", "''") & "%'" & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja)
                     Case 3
-                        SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Subgrupo] like '%" & Replace(Conversoes.Converters.Formata_Numerico_Dados(Me.txtBuscaRapida.Text), "'", "''") & "%'" & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja)
+                        SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Subgrupo] like '%" & Replace(Me.txtBuscaRapida.Text, "'", "''") & "%'" & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja)
                     Case 4
                         SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Código Referência] like '%" & Replace(Me.txtBuscaRapida.Text, "'", "''") & "%'" & FiltraBusca & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja)
                     Case 5
                         SelecaoPrincipal = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where " & Replace(FiltraBusca, "And (", "(") & " [Loja]= " & Conversoes.Converters.Formata_Numerico_Dados(ClassesSelleRioNet.ClasseFuncoesGerais.ConfigLoja)
                 End Select
+                End If
 
             End If
 
@@ -587,6 +599,9 @@ Public Class FRM_Lista_Produtos
     End Sub
 
     Private Sub FRM_Lista_Produtos_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+
+        If FocoInicialDefinido Then Exit Sub
+        FocoInicialDefinido = True
 
         Select Case TipoBusca
 
