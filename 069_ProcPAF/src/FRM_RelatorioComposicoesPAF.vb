@@ -98,13 +98,14 @@ Public Class FRM_RelatorioComposicoesPAF
             Comando = Comando & "    [ESTOQUE] U "
             Comando = Comando & "WHERE  "
             ' Only the configured store's composites with PRODUTO COMPOSTO = 1 and PROCESSADO = 0
-            ' are listed. Components in U are matched by code alone.
+            ' are listed. Components in U are matched by code within the same store.
             Comando = Comando & "    c.[LOJA] = " & Util.Conversoes.Converters.C_numCampo(ClasseFuncoesGerais.ConfigLoja, False)
             Comando = Comando & "    AND c.[LOJA] = e.[LOJA] "
             Comando = Comando & "    AND c.[CÓDIGO COMPOSTO] = e.[CÓDIGO PRODUTO] "
             Comando = Comando & "    AND e.[PRODUTO COMPOSTO] = 1 "
             Comando = Comando & "    AND e.[PROCESSADO] = 0 "
             Comando = Comando & "    AND C.[Código Composição] = U.[Código Produto] "
+            Comando = Comando & "    AND U.[LOJA] = C.[LOJA] "
             Comando = Comando & "ORDER BY "
             Comando = Comando & "    c.[CÓDIGO COMPOSTO], "
             Comando = Comando & "    c.[CÓDIGO COMPOSIÇÃO] "
@@ -203,7 +204,7 @@ Public Class FRM_RelatorioComposicoesPAF
 
             ' These values sit in shared state on FuncoesAuxiliares and are read by the header
             ' handler, so they must be set before CreateDocument runs it.
-            FuncoesAuxiliares.TituloRelatorio = "Listagem de Fornecedores"
+            FuncoesAuxiliares.TituloRelatorio = "Listagem de Composições"
 
 
             AddHandler link.CreateInnerPageHeaderArea, AddressOf FuncoesAuxiliares.Link_CreateInnerPageHeaderArea
@@ -228,6 +229,8 @@ Public Class FRM_RelatorioComposicoesPAF
             link.CreateDocument()
 
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
             FrmImprime = True
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -300,6 +303,7 @@ Public Class FRM_RelatorioComposicoesPAF
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -313,6 +317,7 @@ Public Class FRM_RelatorioComposicoesPAF
                 MsgBox("Lista sem dados !", MsgBoxStyle.Exclamation, Config.paf_nome)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -328,6 +333,7 @@ Public Class FRM_RelatorioComposicoesPAF
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class
