@@ -101,7 +101,9 @@ Public Class FRM_Teclado_Input_Padrao
         Catch ex As Exception
 
         Finally
-            Timer1.Enabled = True
+            If Not Me.IsDisposed AndAlso Me.DialogResult = DialogResult.None Then
+                Timer1.Enabled = True
+            End If
         End Try
     End Sub
     Private Sub BotaoOK()
