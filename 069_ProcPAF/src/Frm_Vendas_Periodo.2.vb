@@ -393,13 +393,11 @@ Partial Public Class Frm_Vendas_Periodo
                 ' its 60D lines, then its 60I lines. The 60 block is therefore grouped by day and
                 ' ECF number, in the order the query sorts them.
                 For i As Integer = 0 To dsRetorno.Tables(0).Rows.Count - 1
-                    ' Summary rows with no earlier summary for that ECF are skipped entirely. That
-                    ' day then produces no 60M, 60A, 60D or 60I lines, even if those switches are
-                    ' on.
-                    If IsDBNull(dsRetorno.Tables(0).Rows(i).Item("COO Começo")) = False Then
+                    ' Summary rows with no earlier summary for that ECF have no starting COO, so
+                    ' that day produces no 60M line. Its 60A, 60D and 60I lines are still written.
 
                         '60M
-                        If Me.itemGera60M Then
+                        If Me.itemGera60M AndAlso IsDBNull(dsRetorno.Tables(0).Rows(i).Item("COO Começo")) = False Then
                             TipoReg = StringFormatoPAF("60M", "TIPO E SUBTIPO", "60M", 3)
                             DataInicial = PeriodoFormatoPAF("60M", "DATA MOVIMENTO", C_Date(dsRetorno.Tables(0).Rows(i).Item("Data Movimento")), False)
                             NumeroSerieECF = StringFormatoPAF("60M", "NUMERO SERIE ECF", dsRetorno.Tables(0).Rows(i).Item("Nº Serie ECF"), 20)
@@ -843,11 +841,12 @@ Partial Public Class Frm_Vendas_Periodo
                             SQL = SQL & "	[Tmp].[Aliquota], "
                             SQL = SQL & "	[Tmp].[Tributo], "
                             SQL = SQL & "	[Tmp].[Cancelado] "
-                            ' The sort has no COO key. Lines of different receipts on the same day
-                            ' and ECF are ordered by item number, then item code.
+                            ' Lines of the same day and ECF are grouped by receipt COO, then
+                            ' ordered by item number and item code.
                             SQL = SQL & "ORDER BY "
                             SQL = SQL & "	[Tmp].[Data Movimento], "
                             SQL = SQL & "	[Tmp].[Nº Serie ECF], "
+                            SQL = SQL & "	[Tmp].[COO], "
                             SQL = SQL & "	[Tmp].[Numero Item], "
                             SQL = SQL & "	[Tmp].[Código Item]"
 
@@ -879,7 +878,6 @@ Partial Public Class Frm_Vendas_Periodo
                             Next
 
                         End If
-                    End If
                 Next
             End If
 
@@ -1322,10 +1320,10 @@ Partial Public Class Frm_Vendas_Periodo
             ' Type "99" carries the grand total of all lines in the file.
             bl_REG_90_Aux = bl_REG_90_Aux & NumeroFormatoPAF("90", "TOTAL DE REGISTROS", "99", 2, False, 2)
             ' The grand total is the sum of the per-type counts plus 3. The 3 stands for the 10,
-            ' 11 and one 90 line. It is added even when itemGera10 is off, and even when record 90
-            ' is split over several lines below. Example: 4 lines of 50 and 20 lines of 60 give
-            ' 27.
-            bl_REG_90_Aux = bl_REG_90_Aux & NumeroFormatoPAF("90", "TOTAL GERAL", ValorTotalRegistro90 + 3, 8, False, 2)
+            ' 11 and one 90 line; when itemGera10 is off only 1 is added, for the 90 line. It is
+            ' added even when record 90 is split over several lines below. Example: 4 lines of 50
+            ' and 20 lines of 60 give 27.
+            bl_REG_90_Aux = bl_REG_90_Aux & NumeroFormatoPAF("90", "TOTAL GERAL", ValorTotalRegistro90 + If(Me.itemGera10 = True, 3, 1), 8, False, 2)
             ' The line starts with 30 characters: type 2, CNPJ 14 and IE 14. Each type listed
             ' above adds 10 more: a 2-character type code and an 8-digit count. The 99 total adds
             ' another 10. At these widths the five types plus 99 reach at most 30 + 60 = 90
