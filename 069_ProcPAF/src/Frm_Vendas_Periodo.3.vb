@@ -102,8 +102,10 @@ Partial Public Class Frm_Vendas_Periodo
 
             '| Aqui estamos removendo quebra de linha, pois não iria serem permitidas em um arquivo de texto |
             Campo = Replace(Campo, vbNullChar, "")
-            ' Only the full Environment.NewLine sequence is removed here.
+            ' The full Environment.NewLine sequence and any lone line feed or carriage return are removed here.
             Campo = Replace(Campo, Environment.NewLine, "")
+            Campo = Replace(Campo, vbCr, "")
+            Campo = Replace(Campo, vbLf, "")
 
             '| Caso exista algum espaço na frente ou no final do campo de texto, deverá ser retirado. |
             If Not IsNothing(Campo) Then
@@ -115,7 +117,8 @@ Partial Public Class Frm_Vendas_Periodo
 
 
             If TamanhoFixo Then
-                ValorCampo = Strings.Left(Campo.Trim & Space(Tamanho), Tamanho)
+                ValorCampo = "|" & Strings.Left(Campo.Trim & Space(Tamanho), Tamanho)
+                Return ValorCampo
             End If
 
             ' Longer values are cut to Tamanho. With removerEspaco, spaces exposed by the cut are
@@ -128,7 +131,7 @@ Partial Public Class Frm_Vendas_Periodo
                 End If
                 Return ValorCampo
             End If
-            ' Fields that are not mandatory are never padded and are written as they are.
+            ' Unless TamanhoFixo is set, fields that are not mandatory are not padded and are written as they are.
             If Len(Campo) = Tamanho Or itemObrigado = False Then
                 ValorCampo = "|" & Campo
                 Return ValorCampo
@@ -176,9 +179,10 @@ Partial Public Class Frm_Vendas_Periodo
                     If itemVirgula = False Then
                         ValorCampo = "|" & C_dblCampo(0).ToString(tamInteiro)
                     Else
-                        ' An empty mandatory decimal field is written as Tamanho zeros with no
-                        ' comma inserted.
-                        ValorCampo = "|" & C_dblCampo(Replace(C_dblCampo(0).ToString("0." & TamDec), ",", "")).ToString(tamInteiro)
+                        ' An empty mandatory decimal field is written as Tamanho zeros with the
+                        ' comma inserted before the last NumDec digits.
+                        ValorCampo = C_dblCampo(Replace(C_dblCampo(0).ToString("0." & TamDec), ",", "")).ToString(tamInteiro)
+                        ValorCampo = "|" & Strings.Left(ValorCampo, Len(ValorCampo) - NumDec) & "," & Strings.Right(ValorCampo, NumDec)
                     End If
                 End If
             Else
