@@ -23,6 +23,7 @@ Partial Public Class Frm_Vendas_Periodo
         Dim SpedFiscal1 As New Fiscal.SpedFiscal(Configuracoes.Config.ConexaoDados, progress, grp, owner)
 
         SpedFiscal1.GerarEFD(arqName, CDate(itemDataUm), CDate(itemDataDois), CInt(Me._LojaSelecionada), itemPerfilSPED, ObjFiltros)
+        Return True
 
     End Function
 
@@ -114,7 +115,7 @@ Partial Public Class Frm_Vendas_Periodo
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.SystemModal)
         End Try
 
     End Function
@@ -163,7 +164,7 @@ Partial Public Class Frm_Vendas_Periodo
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.SystemModal)
         End Try
 
     End Function
@@ -224,7 +225,7 @@ Partial Public Class Frm_Vendas_Periodo
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.SystemModal)
         End Try
 
     End Function
