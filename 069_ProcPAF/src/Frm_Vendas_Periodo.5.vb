@@ -357,6 +357,7 @@ Partial Public Class Frm_Vendas_Periodo
             ComCLS.CriarProcedureServicoAcrescimo()
             ComCLS.ExecutaProcedureServicoAcrescimo(C_Date(dataInicio), C_Date(dataFim), _LojaSelecionada)
         End If
+        Return True
 
 
     End Function
