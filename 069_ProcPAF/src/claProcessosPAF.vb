@@ -885,7 +885,7 @@ Public Class claProcessosPAF
             ' The file branch never prints.
             If arqName = True Then
                 If Not cComCLS.WriteFileIO("C:\Ms\Sellerionet\TabPagto.txt", strTexto, True) Then
-                    Return True
+                    Return False
                 End If
                 Assinatura = cSeg.PAFGeraEAD("C:\Ms\Sellerionet\TabPagto.txt")
                 If Assinatura <> "" Then
@@ -1105,8 +1105,8 @@ Public Class claProcessosPAF
     End Function
 
     ''' <summary>
-    ''' One "Nº Série" line per row of ECFS. On error, the function returns Nothing, which
-    ''' concatenates as empty text.
+    ''' One "Nº Série" line per row of ECFS. On error, the exception is passed on to the
+    ''' caller.
     ''' </summary>
     Private Function ListaEcfs(ConnL As String) As String
         Dim ds As DataSet
@@ -1126,7 +1126,7 @@ Public Class claProcessosPAF
             End If
             Return Lista
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -1259,9 +1259,8 @@ Public Class claProcessosPAF
             End Try
         Finally
             ' Finally runs on every exit, including the early Exit Sub for a missing laudo, and it
-            ' clears cComCLS. After this call ComCLS returns Nothing until a new instance is
-            ' assigned, and every other method of this object calls through it.
-            cComCLS = Nothing
+            ' releases the local MD5 helper. cComCLS stays assigned, since every other method of
+            ' this object calls through it.
             MD5 = Nothing
         End Try
     End Sub
@@ -1283,9 +1282,10 @@ Public Class claProcessosPAF
             If Not DataUltimoMovimento(AutDataMovimento) Then
                 Return True
             End If
-            ' The result of this call is not checked. If it fails, AutDataUltimaNota keeps the
-            ' early default date, so the test below lets the notes go out.
-            DataUltimaNFe(AutDataUltimaNota)
+            ' If reading the stored date fails, no note is issued and the function returns False.
+            If Not DataUltimaNFe(AutDataUltimaNota) Then
+                Return False
+            End If
             ' A day earlier than the stored date is skipped; an equal date goes on to issue notes.
             If AutDataMovimento < AutDataUltimaNota Then
                 Return True
@@ -1471,9 +1471,8 @@ Public Class claProcessosPAF
             sExecute += "       UNION ALL "
             sExecute += "       SELECT c.[Código Composição]                AS [Código Produto], "
             sExecute += "              e.[Nome Produto], "
-            ' In this branch the price is [Preço Compra] as stored, with no division by [Dividido
-            ' por].
-            sExecute += "              e.[Preço Compra]                     AS [Preço], "
+            ' As in the server branch, the price is [Preço Compra] divided by [Dividido por].
+            sExecute += "              e.[Preço Compra] / Isnull(e.[Dividido por], 1)  AS [Preço], "
             sExecute += "              e.[Imposto], "
             sExecute += "              e.[Tributo], "
             sExecute += "              SUM(i.[Quantidade] * c.[Quantidade]) AS [Quantidade], "
