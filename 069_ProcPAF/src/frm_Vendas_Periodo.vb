@@ -100,9 +100,11 @@ Partial Public Class Frm_Vendas_Periodo
             itemDataDois = FuncoesAuxiliares.FuncaoPeriodoFinall
             itemPerfilSPED = FuncoesAuxiliares.PerfilSPED
             itemRetificacaoSPED = FuncoesAuxiliares.RetificacaoSPED
+            Return True
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.SystemModal)
+            Return False
         End Try
     End Function
 
