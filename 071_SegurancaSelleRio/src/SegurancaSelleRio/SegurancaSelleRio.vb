@@ -13,6 +13,7 @@ Class DriveInfoApp
     Public Shared Sub Main()
 
         Dim driveCollection As ArrayList = New ArrayList()
+        Dim deviceIds As ArrayList = New ArrayList()
         'Consulta de dispositivos na máquina
         Dim query As ManagementObjectSearcher = New ManagementObjectSearcher("SELECT * FROM Win32_DiskDrive")
 
@@ -22,6 +23,7 @@ Class DriveInfoApp
             hdd.Model = drive("Model").ToString()
             hdd.Type = drive("InterfaceType").ToString()
             driveCollection.Add(hdd)
+            deviceIds.Add(Convert.ToString(drive("DeviceID")).ToUpperInvariant())
         Next drive
 
 
@@ -31,8 +33,10 @@ Class DriveInfoApp
         Dim index As Integer = 0
 
         For Each drive As ManagementObject In query.Get()
-            ' Rows from Win32_PhysicalMedia are paired with Win32_DiskDrive rows by position, so
-            ' the i-th serial is given to the i-th drive from the first query.
+            ' Rows from Win32_PhysicalMedia are paired with Win32_DiskDrive rows by matching Tag
+            ' to DeviceID, and media without a matching drive are skipped.
+            index = deviceIds.IndexOf(Convert.ToString(drive("Tag")).ToUpperInvariant())
+            If index < 0 Then Continue For
             Dim hdd As DriveInfo = CType(driveCollection(index), DriveInfo)
             ' WMI can report a null SerialNumber, so "None" is stored instead of calling ToString
             ' on Nothing.
@@ -41,7 +45,6 @@ Class DriveInfoApp
             Else
                 hdd.SerialNumber = drive("SerialNumber").ToString()
             End If
-            index += 1
         Next drive
 
 
@@ -233,12 +236,13 @@ Public Class Firmware
             ' OPEN_EXISTING never creates the file. The read and write sharing lets other holders
             ' keep it open.
             Dim lFileHandle As Integer = CreateFile(sFileName, GENERIC_WRITE, FILE_SHARE_READ Or FILE_SHARE_WRITE, 0, OPEN_EXISTING, 0, 0)
+            If lFileHandle = -1 Then Return False
             ' Zero for the creation and last-access pointers leaves those times unchanged, so only
             ' the last-write time is set.
             lRet = SetFileTime(lFileHandle, 0, 0, ft)
             CloseHandle(lFileHandle)
 
-            bRetorno = True
+            bRetorno = (lRet <> 0)
 
         Catch exc As Exception
             bRetorno = False
