@@ -28,7 +28,7 @@ Public Class claErro
             If ex IsNot Nothing Then
                 ' Obtêm método a partir da Exception
                 Dim tr As New StackTrace(ex, True)
-                Metodo = tr.GetFrame(tr.FrameCount - 1).GetMethod.Name
+                If tr.FrameCount > 0 Then Metodo = tr.GetFrame(tr.FrameCount - 1).GetMethod.Name
             End If
 
             Texto = Format(Date.Now, "dd/MMM/yy;HH:mm:ss") & ";"
@@ -38,13 +38,13 @@ Public Class claErro
             If Trim(Metodo) <> "" Then Texto = Texto & "Metodo: " & Metodo & ";"
             If Trim(TextoAdicional) <> "" Then Texto = Texto & "Adicional: " & TextoAdicional & ";"
 
-            Texto = Texto & vbNewLine & ex.StackTrace.ToString()
+            If ex IsNot Nothing AndAlso ex.StackTrace IsNot Nothing Then Texto = Texto & vbNewLine & ex.StackTrace.ToString()
             d = New StreamWriter(NomeArq, True) 'Grava arquivo de log dos erros
             d.WriteLine(Texto)
             d.Close()
 
         Finally
-            If ExibeErro = True Then
+            If ExibeErro = True AndAlso ex IsNot Nothing Then
                 MsgBox(ex.Message, MsgBoxStyle.Critical, prcAtual.ProcessName.Trim)
             End If
 
