@@ -426,7 +426,7 @@ Public Class ControleTeclado
                     If txtDisplay.Text = "" Then
                         ' An empty Limpa while in "Senha" goes back to the operator step and
                         ' forgets the code already entered.
-                        MudaStatusDigitacaoTeclado(lblOperacao, txtDisplay, "Operador", 8, "")
+                        MudaStatusDigitacaoTeclado(lblOperacao, txtDisplay, "Operador", 10, "")
                         lblRetorno.Text = ""
                     End If
                 Case "Valor ", "Quantidade "
@@ -687,6 +687,7 @@ Public Class ControleTeclado
                     If AceitaVirgulaTeclado = False Then Exit Sub
                     If InStr(txtDisplay.Text, ",") > 0 Then Exit Sub
                 End If
+                If txtDisplay.Text.Length >= txtDisplay.MaxLength Then Exit Sub
                 txtDisplay.SelectionStart = txtDisplay.TextLength
                 txtDisplay.SelectionLength = 0
                 txtDisplay.Text = txtDisplay.Text & e.KeyChar
