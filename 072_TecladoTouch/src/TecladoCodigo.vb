@@ -50,9 +50,9 @@ Public Class TecladoCodigo
     End Sub
 
     Private Sub pressiona(ByVal texto As String)
-        ' teclas counts button presses only, capped at ten to match MaxLength 10; extra presses
-        ' are ignored but focus still returns.
-        If teclas < 10 Then
+        ' teclas counts button presses only; the code is capped at ten characters to match
+        ' MaxLength 10; extra presses are ignored but focus still returns.
+        If txtCodigo.TextLength < 10 Then
             txtCodigo.Text += texto
             teclas += 1
         End If
