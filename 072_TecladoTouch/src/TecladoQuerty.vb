@@ -376,6 +376,7 @@ Public Class TecladoQuerty
     Public Function DefineAtributosTextBox(ByVal controle As TextoNumerico) As Boolean
         Me.txtDisplay.Formatacao = controle.Formatacao
         Me.txtDisplay.MaxLength = controle.MaxLength
+        DefineAtributosTextBox = True
     End Function
 #End Region
 
