@@ -539,12 +539,12 @@ TeclaLida:
                                     ' not use up one of the five slots.
                                     If Cont2 <= 5 Then
                                         Sleep(10)
+                                        PesoBal2 = PesoBal2 & Etiqueta
+                                        Cont2 = Cont2 + 1
                                         If InStr(PesoBal2, Chr(0)) > 0 Then
                                             PesoBal2 = Replace(PesoBal2, Chr(0), "")
                                             Cont2 = Cont2 - 1
                                         End If
-                                        PesoBal2 = PesoBal2 & Etiqueta
-                                        Cont2 = Cont2 + 1
                                     End If
                                 Loop
                                 ' Two integer and three decimal digits, e.g. "01250" becomes
