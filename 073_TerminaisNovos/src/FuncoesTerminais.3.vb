@@ -58,9 +58,9 @@ NaoVazio:
             Case "ATENDENTE"
                 TextoDigitado = LeLista(Lista, terminal, 2)
                 ' With Transferencia set to "1", this step jumps to the table checks in INICIO and
-                ' uses the table from column 2 as the typed text. The default here is "1", but in
-                ' INICIO it is "0".
-                If Configuracoes.Config.LeDadoArquivoIni("OPERACOES TERMINAL " & terminal & "", "Transferencia", "1", "c:\ms\misterchefnet\" & "Terminais" & ".ini") = "1" Then GoTo NaoVazio
+                ' uses the table from column 2 as the typed text. The default here is "0", as in
+                ' INICIO.
+                If Configuracoes.Config.LeDadoArquivoIni("OPERACOES TERMINAL " & terminal & "", "Transferencia", "0", "c:\ms\misterchefnet\" & "Terminais" & ".ini") = "1" Then GoTo NaoVazio
                 Dim Espl As Object = CompletaDigitoMesaArz - Len(ComCLS.FrmVenda & ":" & TextoDigitado)
 
                 If ConfigModeloTerminal = "COLLETER" Then
@@ -90,13 +90,6 @@ NaoVazio:
                         Call EnviaInputTerminal(0, Lista, 1, 5, Hub, terminal, 1, 1, 1, "Erro Delete !" & vbCr & "Cod:", 1, 13, "01010", 0, 0, 1, 0)
                         Exit Function
                     End If
-                    ' The row is already deleted here. On failure, the counters in columns 4 and
-                    ' 10 are not decremented.
-                    If Configuracoes.Config.Config_Cartao_Happy_Hour = True AndAlso ComCLS.HappyCalculaDesconto(Configuracoes.Config.ConexaoDados, MensagemAtendente, ClasseFuncoesGerais.ConfigLoja) = False Then
-                        Call EnviaInputTerminal(0, Lista, 1, 5, Hub, terminal, 1, 1, 1, "Erro Delete !" & vbCr & "Cod:", 1, 13, "01010", 0, 0, 1, 0)
-                        Exit Function
-                    End If
-
                     Call EscreveLista(Lista, terminal, 4, NovoCodigo, 1)
                     ' Both the item count and the counter drop by one, for example 5 to 4.
                     Call EscreveLista(Lista, terminal, 10, CDbl2(QtdeCodigo) - CDbl(1), 1)
@@ -105,6 +98,13 @@ NaoVazio:
 
                     Call EscreveLista(Lista, terminal, 11, "", 1)
                     Call EscreveLista(Lista, terminal, 13, "", 1)
+
+                    ' The row is already deleted and the counters in columns 4 and 10 already
+                    ' decremented here.
+                    If Configuracoes.Config.Config_Cartao_Happy_Hour = True AndAlso ComCLS.HappyCalculaDesconto(Configuracoes.Config.ConexaoDados, MensagemAtendente, ClasseFuncoesGerais.ConfigLoja) = False Then
+                        Call EnviaInputTerminal(0, Lista, 1, 5, Hub, terminal, 1, 1, 1, "Erro Delete !" & vbCr & "Cod:", 1, 13, "01010", 0, 0, 1, 0)
+                        Exit Function
+                    End If
                 End If
                 Dim TotalConsumo As Object = CompletaDigitoMesaArz - Len("No. Itens:" & NovoCodigo)
                 Call EnviaInputTerminal(0, Lista, 0, 2, Hub, terminal, 1, 1, 1, "No. Itens:" & NovoCodigo & Space(TotalConsumo) & Chr(13) & "Cod:", 1, 13, "01010", 0, 0, 0, 0)
