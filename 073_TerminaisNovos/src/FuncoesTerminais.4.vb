@@ -57,10 +57,11 @@ Partial Module FuncoesTerminais
                 Pos = CInt(Val(Guarda2))
                 ' The product list for the table is loaded only when the stored position is 0. A
                 ' non-zero position reuses the list already on screen.
-                If Pos = 0 Then Call CarregaListaProdutos(terminal, TextoDigitado)
+                If Pos = 0 Then Call CarregaListaProdutos(terminal, TextoDigitado) : Pos = -1
                 If FrmPrincipal.DefInstance.ListProdutos(terminal).Items.Count > 0 Then
                     ' The first row is shown directly only when its item number is 1. Otherwise
-                    ' the position after the stored one is shown.
+                    ' the position after the stored one is shown, starting at the first row after a
+                    ' fresh load.
                     If FrmPrincipal.DefInstance.ListProdutos(terminal).Items.Item(0).SubItems.Item(3).Text = 1 Then
                         FrmPrincipal.DefInstance.ListProdutos(terminal).Items.Item(0).EnsureVisible()
                         FrmPrincipal.DefInstance.ListProdutos(terminal).Items.Item(0).Selected = True
@@ -77,7 +78,7 @@ Partial Module FuncoesTerminais
                                 Guarda = Guarda & ExibeQuantidade(item.SubItems(2).Text)
                                 AEntregar = Guarda
                             Case "GRADUAL", "GRADUAL TCP/IP"
-                                Espaco = 20 - Len(Mid(item.SubItems(1).Text, 1, 16))
+                                Espaco = 20 - Len("It:" & item.SubItems(3).Text & "  Qt:" & ExibeQuantidade(item.SubItems(2).Text))
                                 Guarda = Mid(item.SubItems(1).Text, 1, 16) & vbCr & "It:"
                                 Guarda = Guarda & item.SubItems(3).Text & "  Qt:"
                                 Guarda = Guarda & ExibeQuantidade(item.SubItems(2).Text)
