@@ -109,6 +109,9 @@ Re_Inicio:
 
                     If ComCLS.ProcuraCampos1("Consumido", Config.ConexaoDados, "Execute Vendas_Seleciona_Infos_Cartao_Gerado " & crtNumero(TextoDigitado), False) = False Then
                         MensagemErro = "Erro ao tentar recuperar consumo do cartao! "
+                        EnviaInputTerminal(1, Lista, 1, 2, Hub, Terminal, 1, 2, 1, MensagemErro & Chr(13) & ComCLS.FrmVenda & ":", 1, DigitoMaximoMesaArz, _
+                                           "01000")
+                        Exit Function
                     End If
 
                     ' At the exit gate, a positive Consumido is shown as consumption and anything
@@ -449,6 +452,7 @@ Re_Inicio:
                     If IsNumeric(TextoDigitado) = False Then
 
                         Codigo = LeLista(Lista, Terminal, 2)
+                        EscreveLista(Lista, Terminal, 1, "ENTREGADOR")
 
                         divisores = CompletaDigitoMesaArz - Len("Pedido:" & Codigo)
                         EnviaInputTerminal(0, Lista, 0, 2, Hub, Terminal, 1, 1, 1, "Pedido:" & Codigo & Space(divisores) & Chr(13) & "Entregador:", 1, 4, _
@@ -479,6 +483,7 @@ Re_Inicio:
                     If ProcuraAtendente(Atendente) = False Then
 
                         Codigo = LeLista(Lista, Terminal, 2)
+                        EscreveLista(Lista, Terminal, 1, "ENTREGADOR")
 
                         divisores = CompletaDigitoMesaArz - Len("Pedido:" & Codigo)
                         EnviaInputTerminal(0, Lista, 0, 2, Hub, Terminal, 1, 1, 1, "Pedido:" & Codigo & Space(divisores) & Chr(13) & "Entregador:", 1, 4, _
@@ -491,8 +496,10 @@ Re_Inicio:
                     Codigo = LeLista(Lista, Terminal, 2)
 
                     ' SaiEntregador receives the order, the driver and the typed time. On failure
-                    ' the driver column is cleared and the session is kept.
+                    ' the driver column is cleared and the stage returns to asking for the order.
                     If SaiEntregador(Codigo, Atendente, TextoDigitado) = False Then
+                        EscreveLista(Lista, Terminal, 1, "INICIO", 1)
+                        EscreveLista(Lista, Terminal, 2, "", 1)
 
 
                         MensagemErro = "ERRO NA SAIDA ! "
@@ -643,14 +650,14 @@ Inicio2:
                 Case "PROMOTER"
 
                     If Mid(TextoDigitado, 1, 1) = Chr(0) Then
-                        Codigo = LeLista(Lista, Terminal, 2)
-                        divisores = CompletaDigitoMesaArz - Len(ComCLS.FrmVenda & ":" & Codigo)
-                        EnviaInputTerminal(0, Lista, 1, 3, Hub, Terminal, 1, 1, 1, ComCLS.FrmVenda & ":" & Codigo & Space(divisores) & Chr(13) & "Atend:", 1, 4, "0100" & Config_Solicita_Conferencia, , , 1)
+                        NomeProduto = LeLista(Lista, Terminal, 6)
+                        divisores = CompletaDigitoMesaArz - Len(Mid(NomeProduto, 1, 16))
+                        EnviaInputTerminal(0, Lista, 0, 5, Hub, Terminal, 1, 1, 1, Mid(NomeProduto, 1, 16) & Space(divisores) & Chr(13) & "PROM:", 1, 4, "01000", , , 0)
                     Else
                         If IsNumeric(TextoDigitado) = False Then
-                            Codigo = LeLista(Lista, Terminal, 2)
-                            divisores = CompletaDigitoMesaArz - Len(ComCLS.FrmVenda & ":" & Codigo)
-                            EnviaInputTerminal(0, Lista, 1, 3, Hub, Terminal, 1, 1, 1, ComCLS.FrmVenda & ":" & Codigo & Space(divisores) & Chr(13) & "Atend:", 1, 4, "0100" & Config_Solicita_Conferencia, , , 1)
+                            NomeProduto = LeLista(Lista, Terminal, 6)
+                            divisores = CompletaDigitoMesaArz - Len(Mid(NomeProduto, 1, 16))
+                            EnviaInputTerminal(0, Lista, 0, 5, Hub, Terminal, 1, 1, 1, Mid(NomeProduto, 1, 16) & Space(divisores) & Chr(13) & "PROM:", 1, 4, "01000", , , 0)
                         Else
                             If ProcuraAtendente(TextoDigitado) = False Then
                                 ' An unknown promoter keeps the PROMOTER stage and asks again.
@@ -1139,6 +1146,14 @@ SubModuloQtde:
 
                     If Grava_Pedido(Lista, Terminal, FracaoCompletar, IdGuid) = False Then
 
+                        EscreveLista(Lista, Terminal, 15, ValorConsumido)
+                        ValorParcial = FormatNumber(CDbl2(ValorConsumido), 2)
+                        If FracaoEscolhida = "" Then
+                            EscreveLista(Lista, Terminal, 10, CDbl2(LeLista(Lista, Terminal, 10)) - 1)
+                            QtdeProduto = CDbl2(LeLista(Lista, Terminal, 4)) - 1
+                            EscreveLista(Lista, Terminal, 4, QtdeProduto, 1)
+                        End If
+
                         If MensagemErro = "" Then
                             EnviaInputTerminal(0, Lista, 1, 7, Hub, Terminal, 1, 1, 1, "ERRO AO GRAVAR! " & Chr(13) & "QTDE:", 1, 2, "01011", , 0, 1)
                             Exit Function
@@ -1323,29 +1338,26 @@ Re_Qtde:
                 Case "CONTA OPERADOR"
 
                     If Mid(TextoDigitado, 1, 1) = Chr(0) Then
-                        EscreveLista(Lista, Terminal, 20, "CONTA OPERADOR")
+                        EscreveLista(Lista, Terminal, 1, "CONTA OPERADOR")
                         divisores = CompletaDigitoMesaArz - Len(Mid("OPERADOR:", 1, 16))
                         EnviaInputTerminal(0, Lista, 0, 20, Hub, Terminal, 1, 1, 1, Mid("OPERADOR:", 1, 16), 1, 4, "01000", , , 0)
-                        EscreveLista(Lista, Terminal, 20, "")
                         Exit Function
                     End If
 
 
                     If IsNumeric(TextoDigitado) = False Then
-                        EscreveLista(Lista, Terminal, 20, "CONTA OPERADOR")
+                        EscreveLista(Lista, Terminal, 1, "CONTA OPERADOR")
                         divisores = CompletaDigitoMesaArz - Len(Mid("OPERADOR:", 1, 16))
                         EnviaInputTerminal(0, Lista, 0, 20, Hub, Terminal, 1, 1, 1, Mid("OPERADOR:", 1, 16), 1, 4, "01000", , , 0)
-                        EscreveLista(Lista, Terminal, 20, "")
                         Exit Function
                     End If
 
                     ' The typed operator must be a known attendant. It is then passed to
                     ' ContaSolicita together with the count from column 20.
                     If ProcuraAtendente(TextoDigitado) = False Then
-                        EscreveLista(Lista, Terminal, 20, "CONTA OPERADOR")
+                        EscreveLista(Lista, Terminal, 1, "CONTA OPERADOR")
                         divisores = CompletaDigitoMesaArz - Len(Mid("OPERADOR:", 1, 16))
                         EnviaInputTerminal(0, Lista, 0, 20, Hub, Terminal, 1, 1, 1, Mid("OPERADOR:", 1, 16), 1, 4, "01000", , , 0)
-                        EscreveLista(Lista, Terminal, 20, "")
                         Exit Function
                     End If
 
@@ -1370,6 +1382,8 @@ Re_Qtde:
 
                     If IsNumeric(TextoDigitado) = False Then
                         MensagemErro = "ZERO NAO ACEITO "
+                        EscreveLista(Lista, Terminal, 1, "INICIO", 1)
+                        EscreveLista(Lista, Terminal, 2, "", 1)
                         EnviaInputTerminal(1, Lista, 1, 2, Hub, Terminal, 1, 2, 1, MensagemErro & Chr(13) & ComCLS.FrmVenda & ":", 1, DigitoMaximoMesaArz, _
                                            "01" & Config_Fechamento & Config_Transferencia & "1")
                     Else
@@ -1379,6 +1393,8 @@ Re_Qtde:
                             MesaOrigem = LeLista(Lista, Terminal, 20)
                         Else
                             MensagemErro = "ZERO NAO ACEITO "
+                            EscreveLista(Lista, Terminal, 1, "INICIO", 1)
+                            EscreveLista(Lista, Terminal, 2, "", 1)
                             EnviaInputTerminal(1, Lista, 1, 2, Hub, Terminal, 1, 2, 1, MensagemErro & Chr(13) & ComCLS.FrmVenda & ":", 1, DigitoMaximoMesaArz, _
                                                "01" & Config_Fechamento & Config_Transferencia & "1")
                             Exit Function
