@@ -33,7 +33,8 @@ Partial Module FuncoesTerminais
             Dim dataIniv As Date
             Dim x As Integer
             Dim dados As String
-            For x = 0 To Lista.Items.Count
+            For x = 0 To Lista.Items.Count - 1
+                Try
                 dados = LeLista(Lista, x, 27)
                 ' Column 27 holds the terminal's last-activity time. A value of one character or
                 ' less means there is nothing to reset.
@@ -48,6 +49,9 @@ Partial Module FuncoesTerminais
                         End If
                     End If
                 End If
+                Catch exLinha As Exception
+
+                End Try
             Next
         Catch ex As Exception
 
