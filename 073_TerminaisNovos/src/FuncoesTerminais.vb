@@ -88,7 +88,7 @@ Partial Module FuncoesTerminais
 
     ''' <summary>
     ''' Clears the terminal's row, cancels its open items, then deletes the terminal's status
-    ''' number. Errors are swallowed, so callers cannot tell whether any step ran.
+    ''' number. An error stops the remaining steps and leaves its message in ComCLS.MENSAGEM_ERRO.
     ''' </summary>
     Public Function CancelaTudo(ByRef Lista As ListView, ByRef Terminal As Short) As Object
         Try
@@ -96,6 +96,7 @@ Partial Module FuncoesTerminais
             CancelaNaoEncerrado(Lista, Terminal)
             ComCLS.StatusNumeroDelete(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, CStr(0), CStr(Terminal), ComCLS.FrmVenda, False, False)
         Catch ex As Exception
+            ComCLS.MENSAGEM_ERRO = ex.Message
         End Try
         Return Nothing
     End Function
@@ -124,8 +125,8 @@ Partial Module FuncoesTerminais
     Public Function EncerraRegistros(ByRef Terminal As Short, ByVal arzMesa As String, ByVal EntregarMesa As String) As Boolean
         Try
             ComCLS.ConfigTipo = ComCLS.FrmVenda
-            ' Reset so the caller sees only errors from this call. An exception leaves it empty
-            ' while still returning False.
+            ' Reset so the caller sees only errors from this call. An exception stores its message
+            ' here while still returning False.
             ComCLS.MENSAGEM_ERRO = ""
             ' Printing order is ticket, then kitchen monitor, then order print. Steps already done
             ' are not undone when a later one fails.
@@ -166,6 +167,7 @@ Partial Module FuncoesTerminais
             End If
             EncerraRegistros = True
         Catch ex As Exception
+            ComCLS.MENSAGEM_ERRO = ex.Message
         End Try
     End Function
 
