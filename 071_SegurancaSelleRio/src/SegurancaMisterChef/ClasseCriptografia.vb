@@ -332,6 +332,7 @@ Namespace SegurancaMisterChef
                                GENERIC_WRITE, _
                                FILE_SHARE_READ Or FILE_SHARE_WRITE, 0, _
                                OPEN_EXISTING, 0, 0)
+                If lFile = -1 Then Exit Function
 
                 ' Seta a data
                 ret = SetFileTime(lFile, 0, 0, lLocalFileTime)
@@ -339,7 +340,7 @@ Namespace SegurancaMisterChef
                 ' Fecha o lFile
                 CloseHandle(lFile)
 
-                SetFileDate = True
+                SetFileDate = (ret <> 0)
 
             Catch ex As Exception
                 SetFileDate = False
