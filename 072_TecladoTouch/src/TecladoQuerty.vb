@@ -408,6 +408,7 @@ Public Class TecladoQuerty
                     End If
 
                 End If
+                If Me.txtDisplay.Text.Length >= Me.txtDisplay.MaxLength Then Exit Sub
                 Me.txtDisplay.SelectionStart = txtDisplay.TextLength
                 Me.txtDisplay.SelectionLength = 0
                 Me.txtDisplay.Text += e.KeyChar
