@@ -86,4 +86,16 @@ Public Class SegurancaTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LogDeErroComExcecaoNaoLancada()
+        Using t As New PastaMs()
+            Dim log As String = Path.Combine(t.Pasta, "C:/Ms/MisterChefNet/MChefErr.log")
+            t.Ini("[Geral]", "GravaLogErro=1")
+            Call New claErro().GravaLogErro(New InvalidOperationException("Gaveta sem resposta"), Me, "Caixa 1")
+            Dim texto As String = IO.File.ReadAllText(log)
+            Assert.Contains("Mensagem: Gaveta sem resposta;", texto)
+            Assert.Contains("Adicional: Caixa 1;", texto)
+        End Using
+    End Sub
+
 End Class
