@@ -54,4 +54,31 @@ Public Class ControleTecladoTests
         End Using
     End Sub
 
+    ''' <summary>Back from the password, the operator code again takes its ten characters.</summary>
+    <Fact>
+    Public Sub CodigoDoOperadorTemDezDigitosAoVoltarDaSenha()
+        Using f As New Form, k As New TecladoTouch.ControleTeclado
+            f.Controls.Add(k)
+            f.Show()
+            k.Configura_Teclado("Senha")
+            Toca(k, "btn1", "btnenter", "btnlimpa")
+            Toca(k, "btn1", "btn2", "btn3", "btn4", "btn5", "btn6", "btn7", "btn8", "btn9", "btn0")
+            Assert.Equal("1234567890", k.ValorPadrao)
+        End Using
+    End Sub
+
+    ''' <summary>A code the host clears takes new digits from the keypad.</summary>
+    <Fact>
+    Public Sub CodigoLimpoPeloHostAceitaNovosDigitos()
+        Using f As New Form, t As New TecladoTouch.TecladoCodigo
+            f.Controls.Add(t)
+            f.Show()
+            Toca(t, "btn1", "btn2", "btn3", "btn4", "btn5", "btn6", "btn7", "btn8", "btn9", "btn0")
+            Assert.Equal("1234567890", t.getCodigo())
+            t.setCodigo("")
+            Toca(t, "btn4", "btn2")
+            Assert.Equal("42", t.getCodigo())
+        End Using
+    End Sub
+
 End Class
