@@ -219,4 +219,66 @@ Public Class ColleterTests
             Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
         End Try
     End Sub
+    ' F3 on a table whose first item is not item 1 (item 1 deleted) shows that item
+    <Fact>
+    Public Sub ConferenciaMostraPrimeiroItemQueNaoEUm()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço]) VALUES " &
+                          "(" & Mesa & ", 1, '" & Produto & "', 'REFRIGERANTE MT', 2, 6.5, 2, 1)")
+        Dim tela = Host()
+        Try
+            Dim log = Teclas(tela, "1 2 BOOT", "1 5 " & Mesa)
+            Dim conferencia = log.Substring(log.LastIndexOf("T1 ->"))
+            Assert.True(conferencia.Contains("REFRIGERANTE MT"), log)
+        Finally
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        End Try
+    End Sub
+
+    ' With the bill closed by an operator, Enter alone at the operator prompt asks again and keeps
+    ' the number of people typed before
+    <Fact>
+    Public Sub ContaParaOperadorAposEnterVazio()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço], [Data/Hora]) VALUES " &
+                          "(" & Mesa & ", 1, '" & Produto & "', 'REFRIGERANTE MT', 2, 6.5, 1, 1, GETDATE())")
+        Dim tela = Host()
+        Try
+            Configuracoes.Config.Config_Conta_Fechar_Para_Operador = True
+            Dim log = Teclas(tela, "1 2 BOOT", "1 3 " & Mesa, "1 0 2", "1 0", "1 0 1")
+            Dim conta = Ambiente.Consulta("SELECT [Nº Pessoas] FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+            Assert.True(conta.Rows.Count = 1, log)
+            Assert.Equal(2, CInt(conta.Rows(0)(0)))
+        Finally
+            Configuracoes.Config.Config_Conta_Fechar_Para_Operador = False
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
+        End Try
+    End Sub
+
+    ' A zero transfer destination is refused and the terminal is back at the start: the table typed
+    ' next is opened, not made the destination of the transfer
+    <Fact>
+    Public Sub F2DestinoZeroVoltaAoInicio()
+        Const Outra As Integer = 9252
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (" & Mesa & ", " & Outra & ")")
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Cobrar Serviço], [Data/Hora]) VALUES " &
+                          "(" & Mesa & ", 1, '" & Produto & "', 'REFRIGERANTE MT', 2, 6.5, 1, 1, GETDATE())")
+        Dim tela = Host()
+        Dim ini = Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Terminais.ini")
+        Try
+            File.WriteAllLines(ini, {"[OPERACOES TERMINAL 1]", "Transferencia=1"})
+            Dim log = Teclas(tela, "1 2 BOOT", "1 4 " & Mesa, "1 0 0", "1 0 " & Outra)
+            Assert.True(Ambiente.Consulta("SELECT * FROM [Movimentação] WHERE [Mesa] = " & Mesa).Rows.Count = 1, log)
+            Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Movimentação] WHERE [Mesa] = " & Outra).Rows.Count)
+            Assert.Contains("Atend:", log.Substring(log.LastIndexOf("T1 <-")))
+        Finally
+            tela.Dispose()
+            File.Delete(ini)
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (" & Mesa & ", " & Outra & ")")
+        End Try
+    End Sub
 End Class
