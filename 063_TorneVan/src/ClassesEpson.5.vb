@@ -33,7 +33,7 @@ Partial Module ClassesEpson
             vias = ComCLS.ReadConfig("TEF Padrao", "Vias", "1", "C:\ms\misterchefnet\misterchefnet.ini")
             cont1 = 0
             cont2 = 1
-            tam = Mid$(LinhaCorte, cont2, InStr(Mid$(Texto, cont2), ",") - 1)
+            tam = Mid$(LinhaCorte, cont2, InStr(Mid$(LinhaCorte, cont2), ",") - 1)
             Do Until cont1 >= vias
                 If Linha <= tam Then
                     buffer = Mid(Texto, Linha1, InStr(Mid(Texto, Linha1), Chr(13)) - 1)
@@ -52,7 +52,7 @@ Partial Module ClassesEpson
                             Linha = 1
                             Linha1 = 1
                             cont2 = 1
-                            tam = Mid$(LinhaCorte, cont2, InStr(Mid$(Texto, cont2), ",") - 1)
+                            tam = Mid$(LinhaCorte, cont2, InStr(Mid$(LinhaCorte, cont2), ",") - 1)
                             If cont1 <> vias And vias > 1 Then
                                 If Corte = 1 Then
                                     ' A cut marker goes between copies only when Corte is 1 and
