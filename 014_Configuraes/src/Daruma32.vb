@@ -133,16 +133,14 @@ Module DARUMA32
                 Exit Function
             End If
 
-            Dim arq As IO.StreamWriter
-            ' Append mode keeps anything already in DarumaFrameWork2.xml ahead of the new text,
-            ' and that whole file then replaces DarumaFrameWork.xml.
-            arq = New IO.StreamWriter(NovoArquivo, True)
-            arq.AutoFlush = True
-
             Dim str As IO.StreamReader
             str = New IO.StreamReader(Arquivo, System.Text.Encoding.UTF8)
             Dim infoStr As String
             infoStr = str.ReadToEnd()
+
+            Dim arq As IO.StreamWriter
+            arq = New IO.StreamWriter(NovoArquivo, False)
+            arq.AutoFlush = True
 
             ' These are plain text swaps on the tag plus its first digit, so "<TipoRegistro>2" and
             ' "<TipoRegistro>1" both become "<TipoRegistro>0". A value with spaces after the tag
