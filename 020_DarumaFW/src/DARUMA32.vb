@@ -177,14 +177,12 @@ Module DARUMA32
                 Exit Function
             End If
 
-            ' This opens in append mode, so any text already in DarumaFrameWork2.xml stays ahead
-            ' of the new text.
-            outFile = New StreamWriter(mGeralpath2, True)
-            outFile.AutoFlush = True
-
             MyFile = New StreamReader(mGeralpath, System.Text.Encoding.UTF8)
 
             myText = MyFile.ReadToEnd()
+
+            outFile = New StreamWriter(mGeralpath2, False)
+            outFile.AutoFlush = True
 
             ' Replace compares in binary by default, so it only matches this exact case with the
             ' digit right after the tag.
