@@ -116,7 +116,7 @@ Partial Public Class ClassesBematech
             ' ÚLTIMA DATA DO MÊS ANTERIOR, E NÃO JÁ REALIZAR A LEITURA DO PRIMEIRO MÊS DE UM EXERCICIO...
 
             ' SE JÁ EXISTE ITENS GRAVADOS NO MÊS CORRENTE
-            If ComCLS.ProcuraCampoBD1("Valor", Configuracoes.Config.ConexaoDados, "SELECT COUNT([Nº ECF Estabelecimento]) as [Valor] FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & crtTexto(Right(sNumeroCaixa, 3)) & " AND [Nº Serie ECF] = " & crtTexto(SerieECF) & " AND MONTH([Data Operação]) = " & crtNumero(Now.Month), False, True) Then
+            If ComCLS.ProcuraCampoBD1("Valor", Configuracoes.Config.ConexaoDados, "SELECT COUNT([Nº ECF Estabelecimento]) as [Valor] FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & crtTexto(Right(sNumeroCaixa, 3)) & " AND [Nº Serie ECF] = " & crtTexto(SerieECF) & " AND MONTH([Data Operação]) = " & crtNumero(Now.Month) & " AND YEAR([Data Operação]) = " & crtNumero(Now.Year), False, True) Then
                 '
                 If CDbl2(ComCLS.Retorno1) = 0 Then
                     '
