@@ -150,12 +150,12 @@ Partial Public Class ClassesBematech
             Dim Virada As Boolean = True
             With ComCLS
                 ' Counts entries for this ECF number and series whose month matches the current
-                ' month, in any year. Only when there are none is the fiscal memory reading for
+                ' month of this year. Only when there are none is the fiscal memory reading for
                 ' the previous month issued.
                 If .ProcuraCampoBD1("Valor",
                   Config.ConexaoDados, "SELECT COUNT([Nº ECF Estabelecimento]) as [Valor] FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " &
                                             crtTexto(Microsoft.VisualBasic.Right(sLeitura17, 3)) & " AND [Nº Serie ECF] = " &
-                                            crtTexto(SerieECF) & " AND MONTH([Data Operação]) = " & crtNumero(CStr(Now.Month)), False, True) Then
+                                            crtTexto(SerieECF) & " AND MONTH([Data Operação]) = " & crtNumero(CStr(Now.Month)) & " AND YEAR([Data Operação]) = " & crtNumero(CStr(Now.Year)), False, True) Then
 
                     If CDbl2(ComCLS.Retorno1) = 0 Then
 
