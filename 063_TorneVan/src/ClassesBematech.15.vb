@@ -158,7 +158,7 @@ Partial Public Class ClassesBematech
         'Confere se a leitura da redução já foi gravada em banco de dados
         '**************************************************************************
 
-        If Me.ComCLS.ProcuraCampoBD1("Valor", Config.ConexaoDados, "SELECT COUNT([Nº ECF Estabelecimento]) as [Valor] FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & crtTexto(Microsoft.VisualBasic.Right(NCaixa, 3)) & " AND [Nº Serie ECF] = " & crtTexto(SerieECF) & " AND MONTH([Data Operação]) = " & crtNumero(Now.Month), False, True) = True Then
+        If Me.ComCLS.ProcuraCampoBD1("Valor", Config.ConexaoDados, "SELECT COUNT([Nº ECF Estabelecimento]) as [Valor] FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & crtTexto(Microsoft.VisualBasic.Right(NCaixa, 3)) & " AND [Nº Serie ECF] = " & crtTexto(SerieECF) & " AND MONTH([Data Operação]) = " & crtNumero(Now.Month) & " AND YEAR([Data Operação]) = " & crtNumero(Now.Year), False, True) = True Then
             If CDbl2(ComCLS.Retorno1) = 0 Then
 
                 'faz a leitura na memória fiscal
