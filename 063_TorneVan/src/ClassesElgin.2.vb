@@ -136,10 +136,10 @@ Partial Public Class ClassesElgin
             Dim MesCorrenteAux As String
             Dim AnoCorrenteAux As String
 
-            ' If this ECF and serial have no rows in the current month number (any year), the
+            ' If this ECF and serial have no rows in the current month of this year, the
             ' fiscal memory is read for the whole previous month. Only the last three characters
             ' of ECFNumero are used here, in the duplicate check and in the insert.
-            If ComCLS.ProcuraCampoBD1("Valor", Config.ConexaoDados, "SELECT COUNT([Nº ECF Estabelecimento]) as [Valor] FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & crtTexto(Right(ECFNumero, 3)) & " AND [Nº Serie ECF] = " & crtTexto(SerieECF) & " AND MONTH([Data Operação]) = " & crtNumero(Now.Month), False, True) Then
+            If ComCLS.ProcuraCampoBD1("Valor", Config.ConexaoDados, "SELECT COUNT([Nº ECF Estabelecimento]) as [Valor] FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & crtTexto(Right(ECFNumero, 3)) & " AND [Nº Serie ECF] = " & crtTexto(SerieECF) & " AND MONTH([Data Operação]) = " & crtNumero(Now.Month) & " AND YEAR([Data Operação]) = " & crtNumero(Now.Year), False, True) Then
                 If CDbl2(ComCLS.Retorno1) = 0 Then
                     DiaCorrenteAux = CStr(1)
 
