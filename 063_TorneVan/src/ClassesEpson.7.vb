@@ -93,7 +93,7 @@ Partial Module ClassesEpson
             End If
 
             ' Sem movimento no mês: emite a leitura da memória fiscal do mês anterior
-            If ComCLS.ProcuraCampoBD1("Valor", Configuracoes.Config.ConexaoDados, "SELECT COUNT([Nº ECF Estabelecimento]) as [Valor] FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & Converters.crtTexto(Right(iEcfLoja, 3)) & " AND [Nº Serie ECF] = " & Converters.crtTexto(SerieECF) & " AND MONTH([Data Operação]) = " & Converters.crtNumero(Now.Month), False, True) AndAlso Converters.CDbl2(ComCLS.Retorno1) = 0 Then
+            If ComCLS.ProcuraCampoBD1("Valor", Configuracoes.Config.ConexaoDados, "SELECT COUNT([Nº ECF Estabelecimento]) as [Valor] FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & Converters.crtTexto(Right(iEcfLoja, 3)) & " AND [Nº Serie ECF] = " & Converters.crtTexto(SerieECF) & " AND MONTH([Data Operação]) = " & Converters.crtNumero(Now.Month) & " AND YEAR([Data Operação]) = " & Converters.crtNumero(Now.Year), False, True) AndAlso Converters.CDbl2(ComCLS.Retorno1) = 0 Then
                 ' Working example: run in January 2024, the read covers 01/12/2023 to 31/12/2023.
                 ' In any other month it covers the month before, in the same year.
                 DiaInicial = 1
