@@ -97,7 +97,7 @@ Partial Module ClassesSweda
             If ComCLS.ProcuraCampoBD1("Valor", Configuracoes.Config.ConexaoDados, "SELECT COUNT([Nº ECF Estabelecimento]) as [Valor] FROM [Livros Fiscais] WHERE " & _
                                       "[Nº ECF Estabelecimento] = " & crtTexto(Right(ECF_Dados_Serie, 3)) & _
                                       " AND [Nº Serie ECF] = " & crtTexto(SerieECF) & _
-                                      " AND MONTH([Data Operação]) = " & crtNumero(Now.Month), False, True) = True Then
+                                      " AND MONTH([Data Operação]) = " & crtNumero(Now.Month) & " AND YEAR([Data Operação]) = " & crtNumero(Now.Year), False, True) = True Then
                 If CDbl2(ComCLS.Retorno1) = 0 Then
 
                     ' The range always starts on day 1. January wraps to December of the prior
