@@ -49,6 +49,17 @@ Public Class DarumaTests
         Assert.Equal({"ControlePorta=2", "ThreadNoStartup=0", "AplMensagem1=Mister Chef.net " & versao, "AplMensagem2="}, File.ReadAllLines(Registro))
     End Sub
 
+    ' a temporary copy left by an earlier run that failed is written over, not added to
+    <Fact>
+    Public Sub CopiaDeixadaAntesNaoFicaNoXml()
+        File.WriteAllText(Path.Combine(Ambiente.Pasta, "DarumaFrameWork2.xml"), "<DARUMAFRAMEWORK>" & vbLf)
+        Executa("DARUMA 600")
+
+        Dim texto = File.ReadAllText(Xml)
+        Assert.StartsWith("<?xml", texto)
+        Assert.Contains("<ControleAutomatico>1</ControleAutomatico>", texto)
+    End Sub
+
     ' another model skips every step
     <Fact>
     Public Sub OutroModeloNaoGravaNada()
