@@ -1307,14 +1307,11 @@ pulaValidacao:
             While linhatexto IsNot Nothing
                 contespec = 1
 
-                ' ReadLine returns Nothing at end of file and "" for a blank line, and both
-                ' compare equal to "" here, so either one ends the current block. A blank line is
-                ' dropped and closes a block early. A blank line at the very start of a block,
-                ' such as the second of two blank lines in a row, ends the printout, and later
-                ' lines are not sent.
+                ' ReadLine returns Nothing at end of file, which ends the current block; a blank
+                ' line is sent as a blank line.
                 Do Until contespec > 10
                     Dim bufferTexto As String = sr.ReadLine()
-                    If bufferTexto = "" Then
+                    If bufferTexto Is Nothing Then
                         Exit Do
                     End If
                     linhatexto = linhatexto & bufferTexto & vbCrLf
@@ -1328,6 +1325,7 @@ pulaValidacao:
                     If Continua = True Then
                         ZPMImprimeRelatorioGerencialECF = True
                     Else
+                        sr.Close()
                         ZPMImprimeRelatorioGerencialECF = False
                         Exit Function
                     End If
@@ -1464,7 +1462,7 @@ pulaValidacao:
                     ContLinha = 1
                     Do Until ContLinha > 10
                         Dim Texto As String = sr2.ReadLine()
-                        If Texto = "" Then
+                        If Texto Is Nothing Then
                             Exit Do
                         End If
                         Linha = Linha & Texto & vbCrLf
