@@ -199,7 +199,7 @@ Partial Public Class ClassesBematech
             ' A ÚLTIMA DATA GRAVADA NO LIVRO FISCAL
             ComCLS.ProcuraCampos("Data Movimento", "COO Final", "TG Final", "EmitirLeituraMensal", "", "", "", "", "", "", Config.ConexaoDados, "SELECT * FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & crtTexto(Right(sNumeroCaixa, 3)) & " AND [Nº Serie ECF] = " & crtTexto(SerieECF) & " ORDER BY [Data Movimento] DESC", False)
             '
-            EmitirLeituraMensal = True
+            EmitirLeituraMensal = False
             '
             ' AQUI ELE VAI A ÚLTIMA GRAVAÇÃO NO LIVRO FISCAL E PEGA O SEU TG FINAL PARA FAZER A COMPARAÇÃO ANTES DE OCORRER A GRAVAÇãO
             ' NO LIVRO FISCAL
