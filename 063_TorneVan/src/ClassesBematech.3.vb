@@ -147,7 +147,7 @@ Partial Public Class ClassesBematech
             End If
 
 
-            Dim Virada As Boolean = True
+            Dim Virada As Boolean = False
             With ComCLS
                 ' Counts entries for this ECF number and series whose month matches the current
                 ' month of this year. Only when there are none is the fiscal memory reading for
