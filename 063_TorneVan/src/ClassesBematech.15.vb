@@ -232,7 +232,7 @@ Partial Public Class ClassesBematech
         Dim Numer As String
 
         '****************************************************************************
-        Dim ultimoDiaMensal As Boolean = True
+        Dim ultimoDiaMensal As Boolean = False
 
         ' An empty result means this register and serial have no ledger rows yet, so the first COO
         ' is 1 and the RZ number is 0.
