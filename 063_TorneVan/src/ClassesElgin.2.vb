@@ -193,9 +193,7 @@ Partial Public Class ClassesElgin
                 ' earlier row. Retorno2 plus one becomes QtdLeitura, and Retorno3 is carried into
                 ' Substituicao.
                 ComCLS.ProcuraCampos("Data Movimento", "COO Final", "TG Final", "EmitirLeituraMensal", "", "", "", "", "", "", Config.ConexaoDados, "SELECT * FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & crtTexto(Right(ECFNumero, 3)) & " AND [Nº Serie ECF] = " & crtTexto(SerieECF) & " ORDER BY [Data Movimento] DESC", False)
-                ' Already True here, so the month checks below cannot turn it off. Every insert
-                ' from this branch passes True.
-                EmitirLeituraMS = True
+                EmitirLeituraMS = False
 
                 If ComCLS.Retorno1 = "" Then
 
