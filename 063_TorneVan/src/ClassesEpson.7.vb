@@ -136,7 +136,7 @@ Partial Module ClassesEpson
             ' newest row, in that order.
             ComCLS.ProcuraCampos("Data Movimento", "COO Final", "TG Final", "EmitirLeituraMensal", "", "", "", "", "", "", Configuracoes.Config.ConexaoDados, "SELECT * FROM [Livros Fiscais] WHERE [Nº ECF Estabelecimento] = " & Converters.crtTexto(Right(iEcfLoja, 3)) & " AND [Nº Serie ECF] = " & Converters.crtTexto(SerieECF) & " ORDER BY [Data Movimento] DESC", False)
 
-            EmitirLeituraMensal = True
+            EmitirLeituraMensal = False
             ' An empty Retorno1 means this printer has no row yet. The counter then starts at 1
             ' and the previous grand total at 0.
             If ComCLS.Retorno1 = "" Then
