@@ -158,7 +158,7 @@ Partial Module ClassesSweda
                                             " AND [Nº Serie ECF] = " & crtTexto(SerieECF) & _
                                             " ORDER BY [Data Movimento] DESC", False)
 
-                bUseB = True
+                bUseB = False
                 ' No previous row means the counter starts at 1 and the final total at 0.
                 If ComCLS.Retorno1 = "" Then
 
