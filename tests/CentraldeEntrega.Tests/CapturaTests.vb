@@ -152,6 +152,82 @@ Public Class CapturaTests
         End Try
     End Sub
 
+    ' An item of 2 sold at the central with an ingredient left out (054's delivery sale records
+    ' that as a special sale of -2: the row's -1 for each of the 2) reaches the store's table
+    ' with the same special sale
+    <Fact>
+    Public Sub IngredienteRetiradoCapturadoComAQuantidadeDaCentral()
+        SemeiaPedido()
+        Central_("UPDATE [Movimentação] SET [Quantidade] = 2, [Terminal] = 5 WHERE [Nº Cupom Entrega] = " & Cupom)
+        Central_("INSERT INTO [Vendas Especiais] ([Mesa], [Terminal], [ContadorUnicoMovimentacao], [Quantidade], [Cupom Entrega], [Código Produto], [Contador Inteiros], [Encerrado]) " &
+                 "SELECT -1, 5, [Contador Unico], -2, '" & Cupom & "', " & Produto + 1 & ", 1, 0 FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
+        Dim tela = Principal()
+        Try
+            Passo(tela, "PedidoCarrega")
+            Dim especiais = Local_("SELECT [Quantidade] FROM [Vendas Especiais] WHERE [Código Produto] = " & Produto + 1 & " AND [Cupom Balcão] = '" & Cupom & "'")
+            Assert.Equal(1, especiais.Rows.Count)
+            Assert.Equal(-2D, CDec(especiais.Rows(0)(0)))
+        Finally
+            tela.Dispose()
+            Central_("DELETE FROM [Vendas Especiais] WHERE [Cupom Entrega] = '" & Cupom & "'")
+            Local_("DELETE FROM [Vendas Especiais] WHERE [Cupom Balcão] = '" & Cupom & "'")
+            LimpaPedido()
+        End Try
+    End Sub
+
+    ' Payments changed at the central for captured orders (flag PagamentoAlteradoCentralEntrega)
+    ' are brought to the store; an order flagged there that the store never captured waits, and
+    ' the orders after it are still brought over
+    <Fact>
+    Public Sub PagamentoAlteradoNaCentralMesmoAposPedidoNaoCapturado()
+        Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1)
+        Central_("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros], [PagamentoAlteradoCentralEntrega]) VALUES " &
+                 "(-1, " & Cupom + 1 & ", " & Produto & ", 'PIZZA ENTREGA', 1, 42.5, 'ENTREGA ABERTA', 1, 1, 1, " & Cupom & ", 1, 1, 1)")
+        SemeiaPedido()
+        Central_("INSERT INTO [Contas Fechadas] ([Nº Cupom], [Valor Desconto]) VALUES (" & Cupom & ", 0)")
+        Dim tela = Principal()
+        Try
+            Passo(tela, "PedidoCarrega")
+            Central_("UPDATE [Movimentação] SET [PagamentoAlteradoCentralEntrega] = 1 WHERE [Nº Cupom Entrega] = " & Cupom)
+            Passo(tela, "AtualizaPedidoRecebimentoLoja")
+            Assert.False(CBool(Central_("SELECT [PagamentoAlteradoCentralEntrega] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom).Rows(0)(0)))
+            Assert.True(CBool(Central_("SELECT [PagamentoAlteradoCentralEntrega] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1).Rows(0)(0)))
+        Finally
+            tela.Dispose()
+            Central_("DELETE FROM [Contas Fechadas] WHERE [Nº Cupom] = " & Cupom)
+            Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1)
+            LimpaPedido()
+        End Try
+    End Sub
+
+    ' Two captured orders whose payments changed at the central: the second, paid in no cash,
+    ' gets no cash at the store from the first
+    <Fact>
+    Public Sub PagamentoAlteradoNaCentralSemDinheiroDoPedidoAnterior()
+        SemeiaPedido()
+        Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1)
+        Central_("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros], [Entrega Cartao]) VALUES " &
+                 "(-1, " & Cupom + 1 & ", " & Produto & ", 'PIZZA ENTREGA', 1, 42.5, 'ENTREGA ABERTA', 0, 1, 1, " & Cupom & ", 1, 1, 42.5)")
+        Central_("INSERT INTO [Contas Fechadas] ([Nº Cupom], [Valor Desconto]) VALUES (" & Cupom & ", 0), (" & Cupom + 1 & ", 0)")
+        Dim tela = Principal()
+        Try
+            Passo(tela, "PedidoCarrega")
+            Central_("UPDATE [Movimentação] SET [PagamentoAlteradoCentralEntrega] = 1 WHERE [Nº Cupom Entrega] IN (" & Cupom & ", " & Cupom + 1 & ")")
+            Passo(tela, "AtualizaPedidoRecebimentoLoja")
+            Dim segundo = Local_("SELECT [Entrega Dinheiro], [Entrega Cartao] FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom + 1)
+            Assert.Equal(1, segundo.Rows.Count)
+            Assert.Equal(0D, CDec(segundo.Rows(0)("Entrega Dinheiro")))
+            Assert.Equal(42.5D, CDec(segundo.Rows(0)("Entrega Cartao")))
+        Finally
+            tela.Dispose()
+            Central_("DELETE FROM [Contas Fechadas] WHERE [Nº Cupom] IN (" & Cupom & ", " & Cupom + 1 & ")")
+            Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1)
+            Local_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom + 1)
+            Local_("DELETE FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom + 1)
+            LimpaPedido()
+        End Try
+    End Sub
+
     ' An order the central cancelled whole (its rows gone there, a cancellation row for
     ' this store left) loses its items and its account at the store; the cancellation row is removed
     <Fact>
