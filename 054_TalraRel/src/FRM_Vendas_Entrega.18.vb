@@ -142,7 +142,7 @@ Partial Public Class FRM_Vendas_Entrega
             ' itemCPendente later decides whether the order is printed through
             ' FinalizaImprimePedido and, in delivery-centre mode, whether it is closed with
             ' EncerrarPedido.
-            If ComCLS.ProcuraCampos1("Código Produto", Config.ConexaoDados, "SELECT [Código Produto] FROM [Movimentação] WHERE [Mesa] = " + FuncoesDados.crtNumero(itemNumero) + " AND [Encerrado] = 0 OR [Impresso Pendente] = 1", False) = True Then
+            If ComCLS.ProcuraCampos1("Código Produto", Config.ConexaoDados, "SELECT [Código Produto] FROM [Movimentação] WHERE [Mesa] = " + FuncoesDados.crtNumero(itemNumero) + " AND ([Encerrado] = 0 OR [Impresso Pendente] = 1)", False) = True Then
                 itemCPendente = True
             Else
                 itemCPendente = False
