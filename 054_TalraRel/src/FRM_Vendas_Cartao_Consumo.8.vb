@@ -42,7 +42,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
                 ' When this lookup finds a row for the table, the count is kept. Otherwise it
                 ' drops by one.
-                If ComCLS.ProcuraCampos1("Tablita", ConexaoDados, "SELECT Tablita FROM Movimentação WHERE Mesa = " & CLng(Val(txtMesa.Text)) & " AND Encerrado = 1 OR [Impresso Pendente] = 1 ORDER BY [Contador Inteiros]", False) Then
+                If ComCLS.ProcuraCampos1("Tablita", ConexaoDados, "SELECT Tablita FROM Movimentação WHERE Mesa = " & CLng(Val(txtMesa.Text)) & " AND (Encerrado = 1 OR [Impresso Pendente] = 1) ORDER BY [Contador Inteiros]", False) Then
                 Else
 
                     ' A failed tablet update stops here, before the printer memory or the products
