@@ -145,6 +145,64 @@ Public Class FiscalTests
         Assert.Contains(linhas, Function(l) l.StartsWith("90" & cnpj))
     End Sub
 
+    ' The SINTEGRA file of March 2013 for a printer whose first reduction Z falls in it (no
+    ' earlier reduction, so no starting COO): the day's 60A line is still written
+    <Fact>
+    Public Sub SintegraPrimeiraReducaoComSeu60A()
+        Ambiente.Consulta("DELETE FROM [Mapa Resumo] WHERE [Nº Serie ECF] = 'TESTE93710'")
+        Ambiente.Consulta("INSERT INTO [Mapa Resumo] ([Nº Serie ECF], [Nº ECF], [Data Movimento], [Nº Loja], [CRZ], [COO], [CRO], [Venda Bruta], [Totalizador Geral], [TP 01], [Tipo TP 01], " & BasesTP & ") " &
+                          "VALUES ('TESTE93710', 93, '2013-03-05', 1, 1, 20, 1, '10', 10, '18', 'T', 10" & String.Concat(Enumerable.Repeat(", 0", 20)) & ")")
+        Try
+            Dim linhas = SintegraDe(2013, 3)
+            Assert.Contains(linhas, Function(l) l.StartsWith("60A20130305" & "TESTE93710".PadRight(20) & "1800000000001000"))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Mapa Resumo] WHERE [Nº Serie ECF] = 'TESTE93710'")
+        End Try
+    End Sub
+
+    ' Two receipts of one day on one printer, two items each: the day's 60I lines come
+    ' receipt by receipt
+    <Fact>
+    Public Sub SintegraItensPorCupom()
+        Ambiente.Consulta("DELETE FROM [Mapa Resumo] WHERE [Nº Serie ECF] = 'TESTE93711'; DELETE FROM [ECF Item Log] WHERE [Nº Serie ECF] = 'TESTE93711'")
+        For Each reducao In {"'2013-03-04', 1, 100", "'2013-03-05', 2, 110"}
+            Ambiente.Consulta("INSERT INTO [Mapa Resumo] ([Nº Serie ECF], [Nº ECF], [Data Movimento], [CRZ], [COO], [Nº Loja], [CRO], [Venda Bruta], [Totalizador Geral], " & BasesTP & ") " &
+                              "VALUES ('TESTE93711', 94, " & reducao & ", 1, 1, '0', 0" & String.Concat(Enumerable.Repeat(", 0", 21)) & ")")
+        Next
+        For Each item In {"101, 1, 93711, 'ESFIHA'", "101, 2, 93712, 'SUCO'", "102, 1, 93711, 'ESFIHA'", "102, 2, 93712, 'SUCO'"}
+            Ambiente.Consulta("INSERT INTO [ECF Item Log] ([Nº Serie ECF], [Data Movimento], [Nº Loja], [COO], [Numero Item], [Código Item], [Nome Item], [Unidade], [Quantidade], [Valor Unitario], [Valor Liquido], [Aliquota], [Tributo], [Cancelado], [Cupom Fiscal], [PED]) " &
+                              "VALUES ('TESTE93711', '2013-03-05', 1, " & item & ", 'UN', 1, 2.5, 2.5, 18, 'T', 'N', 1, 0)")
+        Next
+        Try
+            Dim linhas = SintegraDe(2013, 3)
+            Dim coos = linhas.Where(Function(l) l.StartsWith("60I20130305TESTE93711")).Select(Function(l) l.Substring(33, 6)).ToArray()
+            Assert.Equal({"000101", "000101", "000102", "000102"}, coos)
+        Finally
+            Ambiente.Consulta("DELETE FROM [Mapa Resumo] WHERE [Nº Serie ECF] = 'TESTE93711'; DELETE FROM [ECF Item Log] WHERE [Nº Serie ECF] = 'TESTE93711'")
+        End Try
+    End Sub
+
+    ' a reduction's 16 tax bases and the totals of its 60A lines for ST, exempt, non-taxed,
+    ' cancelled and discounts (21 columns)
+    Private Shared ReadOnly BasesTP As String = String.Join(", ", Enumerable.Range(1, 16).Select(Function(n) "[Base Calculo TP " & n.ToString("00") & "]")) &
+        ", [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Cancelamentos em ICMS], [Totalizador de Descontos em ICMS]"
+
+    ' The SINTEGRA file of a month as report 35's screen writes it, line by line
+    Private Function SintegraDe(ano As Integer, mes As Integer) As String()
+        Config.ConfigCNPJ = "11222333000181"
+        Config.ConfigIE = "110042490114"
+        Dim texto As String = ""
+        Dim mensagens = Tela.Abre(Of FRM_Sintegra)(Sub() FuncoesDados.TelaGeradorSintegra(False, False),
+            Sub(t)
+                CType(Membro(t, "txtAno"), NumericUpDown).Value = ano
+                CType(Membro(t, "txtMes"), NumericUpDown).Value = mes
+                Clica(t, "btnMenuGeraTxtSintegra")
+                texto = If(CType(Membro(t, "rTxtSintegra"), Control).Text, "")
+            End Sub)
+        Assert.True(texto.StartsWith("10"), String.Join(" / ", mensagens) & " | " & texto)
+        Return texto.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
     ' The SPED Fiscal file of February 2013 (report 85's screen, profile A as it
     ' opens) holds the store's 0000 and the NF-e the screen issued that month as its C100
     ' Written by ProcPAF's Frm_Vendas_Periodo (FrmEFD), as the screen hands it on
