@@ -399,8 +399,8 @@ Partial Public Class Frm_Vendas_Periodo
                 ' printer serial and number in this store. TOP 1 with ORDER BY date DESC picks
                 ' the nearest earlier date. Example: if the previous reduction closed at COO
                 ' 1520, this reduction's 60M starts at 1521. When no earlier reduction exists
-                ' the value is NULL, and the loop below skips that row entirely. That includes
-                ' its 60A, 60D and 60I lines, not only the 60M.
+                ' the value is NULL, and the loop below writes no 60M for that row; its 60A,
+                ' 60D and 60I lines are still written.
                 SQL += "	(SELECT TOP 1 [COO] + 1 FROM [Mapa Resumo] WHERE [Nº Serie ECF] = R.[Nº Serie ECF] AND [Nº ECF] = R.[Nº ECF] AND [Data Movimento] < R.[Data Movimento] AND [Nº Loja] = R.[Nº Loja] ORDER BY [Data Movimento] DESC) as [COO Começo] "
                 SQL += "FROM "
                 SQL += "	[Mapa Resumo] R "
@@ -422,11 +422,8 @@ Partial Public Class Frm_Vendas_Periodo
                 For i = 0 To dados.Tables(0).Rows.Count - 1
 
                     '60M - Registro Mestre
-                    If Not IsDBNull(dados.Tables(0).Rows(i)("COO Começo")) Then
 
-                        ' Rows without COO Começo reach none of the blocks below, whatever the
-                        ' itemGera60 flags say.
-                        If itemGera60M Then
+                        If itemGera60M AndAlso Not IsDBNull(dados.Tables(0).Rows(i)("COO Começo")) Then
 
                             campo1 = UsarCLS.StringFormatoPAF("60M", "TIPO E SUBTIPO", "60M", 3)
                             campo2 = UsarCLS.PeriodoFormatoPAF("60M", "DATA MOVIMENTO", C_Date(dados.Tables(0).Rows(i)("Data Movimento")), False)
@@ -960,6 +957,7 @@ Partial Public Class Frm_Vendas_Periodo
                             SQL += "ORDER BY "
                             SQL += "	[Tmp].[Data Movimento], "
                             SQL += "	[Tmp].[Nº Serie ECF], "
+                            SQL += "	[Tmp].[COO], "
                             SQL += "	[Tmp].[Numero Item], "
                             SQL += "	[Tmp].[Código Item]"
 
@@ -994,7 +992,6 @@ Partial Public Class Frm_Vendas_Periodo
                                 totalRegistro60 = C_dblCampo(totalRegistro60) + 1
                             Next
                         End If
-                    End If
 
                 Next i
 
@@ -1458,9 +1455,10 @@ Partial Public Class Frm_Vendas_Periodo
             Lin90 += UsarCLS.NumeroFormatoPAF("90", "TOTAL DE REGISTROS", "99", 2, False, 2)
             ' The grand total is the sum of the detail counts listed above plus 3.
             ' totalRegistro90 holds only 50, 54, 60, 61 and 75 lines; records 10, 11 and 90
-            ' are not in it, and the constant is the only addition beyond the listed counts.
+            ' are not in it, and the constant is the only addition beyond the listed counts
+            ' (1, for the 90 line, when itemGera10 leaves out 10 and 11).
             ' Example: 4 lines of 50 and 20 of 60 give 24 + 3 = 27.
-            Lin90 += UsarCLS.NumeroFormatoPAF("90", "TOTAL GERAL", totalRegistro90 + 3, 8, False, 2)
+            Lin90 += UsarCLS.NumeroFormatoPAF("90", "TOTAL GERAL", totalRegistro90 + If(itemGera10, 3, 1), 8, False, 2)
 
             ' Record 90 is a 30-column head followed by pairs of record type and count. The
             ' head is type, CGC and inscrição, at widths 2 + 14 + 14. Each pair is 2 + 8
