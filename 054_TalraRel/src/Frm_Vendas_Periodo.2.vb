@@ -62,9 +62,11 @@ Partial Public Class Frm_Vendas_Periodo
                 COOAtual = DS.Tables(0).Rows(i).Item("COO")
                 DataAtual = DS.Tables(0).Rows(i).Item("Data Movimento")
             Next
-            ' "Not found", a failed query and an exception all give the default Date.
+            ' "Not found", a failed query and an exception all give the default Date; an
+            ' exception also shows its message.
             Return Nothing
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Function
 
@@ -98,7 +100,7 @@ Partial Public Class Frm_Vendas_Periodo
 
             ' Retorno2 gets the highest COO in the window and Retorno1 the next one down, or 0
             ' when only one reduction is found. With no rows, the row access throws, the error is
-            ' swallowed and both shared values are left unchanged.
+            ' shown and both shared values are left unchanged.
             If DS.Tables(0).Rows.Count = 1 Then
                 FuncoesDados.UsarCLS.Retorno1 = 0
             Else
@@ -110,7 +112,7 @@ Partial Public Class Frm_Vendas_Periodo
             ' The return type is String, so success yields "1" and failure yields Nothing.
             Return 1
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Function
 
