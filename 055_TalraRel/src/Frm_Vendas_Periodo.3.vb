@@ -64,8 +64,8 @@ Partial Public Class Frm_Vendas_Periodo
 
     ''' <summary>
     ''' Every result starts with the field separator "|". A text longer than Tamanho is cut. A text
-    ''' that is exactly Tamanho long, or not mandatory, is kept as is. Only a shorter mandatory text
-    ''' is padded with spaces.
+    ''' that is exactly Tamanho long, or not mandatory, is kept as is. Only a shorter mandatory text,
+    ''' or any text with TamanhoFixo, is padded with spaces.
     ''' </summary>
     Private Function StringConverteEFD(ByVal itemReg As String, ByVal NomeCampo As String, ByVal Campo As String, ByVal Tamanho As Integer, _
                                        Optional ByVal itemObrigado As Boolean = False, Optional ByVal TamanhoFixo As Boolean = False) As String
@@ -73,6 +73,8 @@ Partial Public Class Frm_Vendas_Periodo
         Try
             Dim itemEspa As Integer = 0
             Campo = Replace(Campo, Chr(0), "")
+            Campo = Replace(Campo, vbCr, "")
+            Campo = Replace(Campo, vbLf, "")
             If Not IsNothing(Campo) Then
                 Campo = Campo.Trim
             End If
@@ -80,7 +82,8 @@ Partial Public Class Frm_Vendas_Periodo
                 Campo = ""
             End If
             If TamanhoFixo = True Then
-                StringConverteEFD = Microsoft.VisualBasic.Left(Campo.Trim & Space(Tamanho), Tamanho)
+                StringConverteEFD = "|" & Microsoft.VisualBasic.Left(Campo.Trim & Space(Tamanho), Tamanho)
+                Exit Function
             End If
 
             If Len(Campo) > Tamanho Then
@@ -125,10 +128,11 @@ Partial Public Class Frm_Vendas_Periodo
                     NumeroConverteEFD = "|" & vCampo.ToString(sTam)
                 Else
                     vCampo = C_dblCampo(0)
-                    ' Zero with the comma stripped is still zero, so a mandatory empty decimal
-                    ' field comes out as Tamanho zeros with no comma.
+                    ' A mandatory empty decimal field comes out as Tamanho zeros with the comma
+                    ' put back before the last NumDec digits, as a filled one.
                     fCampo = C_dblCampo(Replace(vCampo.ToString("0." & sDec), ",", ""))
-                    NumeroConverteEFD = "|" & fCampo.ToString(sTam)
+                    NumeroConverteEFD = fCampo.ToString(sTam)
+                    NumeroConverteEFD = "|" & Microsoft.VisualBasic.Left(NumeroConverteEFD, Len(NumeroConverteEFD) - NumDec) & "," & Microsoft.VisualBasic.Right(NumeroConverteEFD, NumDec)
                 End If
                 Exit Function
             End If
