@@ -199,6 +199,114 @@ Public Class MonitorTests
         End Try
     End Sub
 
+    ''' <summary>The monitor in KDS mode for the test's production point, as the bridge's start leaves it.</summary>
+    Private Shared Function PonteKds() As Global.Monitor.FRM_Monitor
+        Dim tela = CType(FormatterServices.GetUninitializedObject(GetType(Global.Monitor.FRM_Monitor)), Global.Monitor.FRM_Monitor)
+        GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(tela, Nothing)
+        For Each campo In GetType(Global.Monitor.FRM_Monitor).GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Where(Function(f) f.DeclaringType Is GetType(Global.Monitor.FRM_Monitor) AndAlso f.FieldType Is GetType(String))
+            If campo.GetValue(tela) Is Nothing Then campo.SetValue(tela, "")
+        Next
+        Chama(tela, "InitializeComponent")
+        GetType(Global.Monitor.FRM_Monitor).GetField("kdsCaminho").SetValue(tela, "C:\KDS\")
+        GetType(Global.Monitor.FRM_Monitor).GetField("kdsTempo").SetValue(tela, 5000)
+        GetType(Global.Monitor.FRM_Monitor).GetField("local", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(tela, "'" & Ponto & "'")
+        Directory.CreateDirectory(Path.Combine(Ambiente.Pasta, "C:/KDS/orderinfo"))
+        Return tela
+    End Function
+
+    ' Two counter orders one after the other (both at table 0, each with its own cupom) each get
+    ' their own order in the KDS bridge's files
+    <Fact>
+    Public Sub PonteKdsSeparaPedidosDaMesmaMesa()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 90641; INSERT INTO [Estoque] ([Código Produto], [Loja], [Subgrupo]) VALUES (90641, " & ClasseFuncoesGerais.ConfigLoja & ", 'LANCHES')")
+        For Each cupom In {15, 16}
+            Ambiente.Consulta("Execute Imprime_Monitor_Insert 90641, 'X-BURGUER', 1, '', " & cupom & ", 0, '" & Ponto & "', 0, 0, 0, 0, 0, '', 0, 1, 'BALCÃO', 0, '" & Guid.NewGuid().ToString() & "'")
+        Next
+        Dim tela = PonteKds()
+        Try
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() Chama(tela, "kdsCarrega"))
+            Assert.True(mensagens.Count = 0, String.Join(" / ", mensagens))
+            Dim pedidos = Ambiente.Consulta("SELECT [Contador Finalização] FROM [Monitor] WHERE [Local Impressão] = '" & Ponto & "' ORDER BY [Nº Cupom]").Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(0)), 0, CInt(r(0)))).ToList()
+            Assert.Equal(2, pedidos.Distinct().Count())
+            For Each pedido In pedidos
+                Dim ordem = XDocument.Parse("<r>" & File.ReadAllText(Path.Combine(Ambiente.Pasta, "C:/KDS/orderinfo/" & pedido & ".xml")) & "</r>").Descendants("Order").Single()
+                Assert.Equal(CStr(pedido), ordem.Element("ID").Value)
+            Next
+        Finally
+            tela.Dispose()
+        End Try
+    End Sub
+
+    ' An item row that the till wrote without the cancelled flag (NULL) is sent as a plain item,
+    ' its note with it
+    <Fact>
+    Public Sub PonteKdsAceitaItemSemMarcaDeCancelado()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 90641; INSERT INTO [Estoque] ([Código Produto], [Loja], [Subgrupo]) VALUES (90641, " & ClasseFuncoesGerais.ConfigLoja & ", 'LANCHES')")
+        Ambiente.Consulta("Execute Imprime_Monitor_Insert 90641, 'X-BURGUER', 1, 'SEM CEBOLA', 0, 0, '" & Ponto & "', 0, 12, 0, 0, 0, '', 0, 1, 'MESAS', NULL, '" & Guid.NewGuid().ToString() & "'")
+        Dim tela = PonteKds()
+        Try
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() Chama(tela, "kdsCarrega"))
+            Assert.True(mensagens.Count = 0, String.Join(" / ", mensagens))
+            Dim pedido = CInt(Ambiente.Consulta("SELECT [Contador Finalização] FROM [Monitor] WHERE [Local Impressão] = '" & Ponto & "' AND [Apagado] = 1").Rows(0)(0))
+            Dim item = XDocument.Parse("<r>" & File.ReadAllText(Path.Combine(Ambiente.Pasta, "C:/KDS/orderinfo/" & pedido & ".xml")) & "</r>").Descendants("Item").Single()
+            Assert.Equal("1", item.Element("TransType").Value)
+            Assert.Equal(">>Sem Cebola", String.Concat(item.Elements("Condiment").Select(Function(c) c.Element("Name").Value)), ignoreCase:=True)
+        Finally
+            tela.Dispose()
+        End Try
+    End Sub
+
+    ' A note that fills exactly two 11-character condiment lines is sent as those two lines
+    <Fact>
+    Public Sub ObservacaoDeDuasLinhasInteiras()
+        Dim tela = PonteKds()
+        Try
+            Dim linhas = XDocument.Parse("<r>" & tela.xmlCondiment(">>Sem Cebola E Sem Sal", 11, 193, 215, False) & "</r>").Descendants("Name").Select(Function(n) n.Value).ToList()
+            Assert.Equal({">>Sem Cebol", "a E Sem Sal"}, linhas)
+        Finally
+            tela.Dispose()
+        End Try
+    End Sub
+
+    ' The KDS menu (Filter.xml in the menu folder) lists the point's products by subgroup; names
+    ' with an apostrophe or an ampersand still give a file the KDS can read
+    <Fact>
+    Public Sub CardapioKdsComApostrofo()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 90641; INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Subgrupo], [Local Impressão], [Não Exibir no Cardápio], [Imprimir Monitor]) VALUES (90641, " & ClasseFuncoesGerais.ConfigLoja & ", 'PÃO D''ÁGUA', 'PÃES & DOCES', '" & Ponto & "', 0, 1)")
+        Ambiente.Consulta("DELETE FROM [Monitor Local] WHERE [Local Impressao] = '" & Ponto & "'; INSERT INTO [Monitor Local] ([Local Impressao], [PrimaryStation], [SlaveStation]) VALUES ('" & Ponto & "', 1, 2)")
+        Dim tela = PonteKds()
+        GetType(Global.Monitor.FRM_Monitor).GetField("kdsCaminhoCardapio").SetValue(tela, "C:\KDS\")
+        GetType(Global.Monitor.FRM_Monitor).GetField("kdsNomeXMLCardapio").SetValue(tela, "Filter.xml")
+        Try
+            Dim feito As Boolean = False
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() feito = CBool(Chama(tela, "kdsProdutos")))
+            Assert.True(feito, String.Join(" / ", mensagens))
+            Dim categoria = XDocument.Load(Path.Combine(Ambiente.Pasta, "C:/KDS/Filter.xml")).Descendants("Category").Single()
+            Assert.Equal("PÃES & DOCES", categoria.Attribute("Name").Value, ignoreCase:=True)
+            Assert.Equal("PÃO D'ÁGUA", categoria.Element("Item").Attribute("Name").Value, ignoreCase:=True)
+        Finally
+            tela.Dispose()
+            Ambiente.Consulta("DELETE FROM [Monitor Local] WHERE [Local Impressao] = '" & Ponto & "'")
+        End Try
+    End Sub
+
+    ' Asked only who the operator is (no operation named), the operator's right password lets
+    ' the operator in
+    <Fact>
+    Public Sub SenhaSemOperacaoIdentificaOOperador()
+        Dim anterior = Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 1").Rows(0)(0)
+        Try
+            Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & (New ClasseSegurancaInterna).CriptografaSelleRio("4321", True) & "' WHERE [Código Funcionário] = 1")
+            Dim acesso = GetType(Global.Monitor.FRM_Monitor).Assembly.GetType("Monitor.Modulo").GetMethod("acesso")
+            Dim aceito As Boolean = False
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() aceito = CBool(acesso.Invoke(Nothing, {"EXPORTAR PRODUTOS KDS", "1", "4321", False, "", Nothing, 0})))
+            Assert.True(aceito, String.Join(" / ", mensagens))
+            Assert.Equal("1", CStr(Configuracoes.Config.ConfigUsuarioCodigoProvisorio))
+        Finally
+            Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = " & If(IsDBNull(anterior), "NULL", "'" & CStr(anterior).Replace("'", "''") & "'") & " WHERE [Código Funcionário] = 1")
+        End Try
+    End Sub
+
     ' The operator's password: a wrong one is refused, the right one lets the operator in
     <Fact>
     Public Sub SenhaDoOperadorConfere()
