@@ -48,23 +48,26 @@ Public Class frmTecladoCodigo
   End Sub
 
   Private Sub tmrOk_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrOk.Tick
+    Dim blnFecha As Boolean = False
     Try
       tmrOk.Enabled = False
 
       If teclado.getFim Then
+        blnFecha = True
         fim()
         Exit Sub
       End If
 
       If teclado.getOk Then
         confirma()
+        blnFecha = ClasseFuncoesGerais.AcessoPermitido
       End If
 
     Catch ex As Exception
       MsgBox(ex.Message)
 
     Finally
-      tmrOk.Enabled = True
+      If Not blnFecha Then tmrOk.Enabled = True
 
     End Try
 
