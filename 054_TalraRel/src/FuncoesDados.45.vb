@@ -182,10 +182,11 @@ Partial Module FuncoesDados
                     xVisualizar = "1"
                 End If
                 ' Reached only when not opening and no action is given. The provisional user is
-                ' recorded and the function returns False.
+                ' recorded and the function returns True.
                 If acesso = Nothing Then
                     UsarCLS.ConfigUsuarioCodigoProvisorio = operador
                     UsarCLS.ConfigUsuarioNomeProvisorio = xOperador
+                    sistemaAbertura = True
                     Exit Function
                 End If
                 ' Either the ENTRADA screen or the named screen allowing the action is enough.
