@@ -68,7 +68,7 @@ Partial Module FuncoesDados
                             If x = xSeguranca.Length - 1 Then
                                 tentativaAbertura = tentativaAbertura + 1
                                 MsgBox("Acesso negado !", 48, UsarCLS.paf_nome)
-                                If abertura And tentativaAbertura = 3 Then
+                                If abertura And tentativaAbertura >= 3 Then
                                     End
                                 Else
                                     Exit Function
@@ -86,7 +86,7 @@ Partial Module FuncoesDados
                             If x = xSeguranca.Length - 1 Then
                                 tentativaAbertura = tentativaAbertura + 1
                                 MsgBox("Acesso negado !", 48, UsarCLS.paf_nome)
-                                If abertura And tentativaAbertura = 3 Then
+                                If abertura And tentativaAbertura >= 3 Then
                                     End
                                 Else
                                     Exit Function
