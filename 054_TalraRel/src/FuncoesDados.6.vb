@@ -282,6 +282,7 @@ tentaNovamente:
                 tc.setTela(tela)
                 tc.setAcesso(tipoAcesso)
                 tc.ShowDialog()
+                tc.Dispose()
             Else
                 Dim secao As New FRM_Senha
                 secao.abertura = abertura
@@ -290,6 +291,7 @@ tentaNovamente:
                 secao.fecha = fecha
                 secao.BringToFront()
                 secao.ShowDialog()
+                secao.Dispose()
             End If
 
             If ClasseFuncoesGerais.AcessoPermitido = True Then
