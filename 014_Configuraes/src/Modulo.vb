@@ -90,6 +90,7 @@ Module Modulo
             objFrm.setTela(tela)
             objFrm.setAcesso(tipoAcesso)
             objFrm.ShowDialog()
+            objFrm.Dispose()
 
             If acessoOk = True Then
                 Return acessoOk
