@@ -200,6 +200,7 @@ Module Frm_FuncoesFerramentas
             frm.tela = TelaAcesso
             frm.tipoAcesso = TipoOperacao
             frm.ShowDialog()
+            frm.Dispose()
             If ClassesMisterChefNet.ClasseFuncoesGerais.AcessoPermitido = True Then
                 TelaSenha = True
                 Exit Function
