@@ -233,6 +233,7 @@ Restart:
             password.setTela(tela)
             password.setAcesso(tipoAcesso)
             password.ShowDialog()
+            password.Dispose()
             If ClassesSelleRioNet.ClasseFuncoesGerais.AcessoPermitido Then
                 Return True
             End If
