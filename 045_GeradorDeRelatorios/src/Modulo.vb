@@ -84,6 +84,7 @@ Module Modulo
             acesso.setTela(tela)
             acesso.setAcesso(tipoAcesso)
             acesso.ShowDialog()
+            acesso.Dispose()
             If acessoOk = True Then
                 Return True
             End If
