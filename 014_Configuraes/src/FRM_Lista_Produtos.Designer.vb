@@ -19,6 +19,7 @@ Partial Class FRM_Lista_Produtos
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Lista_Produtos))
         Me.btRestaurar = New Stimulsoft.Controls.StiButton
         Me.txtBuscaRapida = New Controles.TextoNumerico
@@ -47,9 +48,9 @@ Partial Class FRM_Lista_Produtos
         Me.cboMenuOperacoes = New DevExpress.XtraBars.BarSubItem
         Me.btnMenuOperacoesSeleciona = New DevExpress.XtraBars.BarButtonItem
         Me.btnFim = New DevExpress.XtraBars.BarButtonItem
-        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel
-        Me.imlMenu = New System.Windows.Forms.ImageList
-        Me.BarManager = New DevExpress.XtraBars.BarManager
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        Me.BarManager = New DevExpress.XtraBars.BarManager(Me.components)
         Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl
         Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl
