@@ -24,6 +24,7 @@ Public Class FRM_Lista_Produtos
     Private SelecaoBusca As String
     Private NomeColuna As String
     Private FiltraBusca As String
+    Private FocoInicialDefinido As Boolean
 #End Region
 
 #Region "Local_Form_Load"
@@ -52,6 +53,7 @@ Public Class FRM_Lista_Produtos
             ' Both return values are cleared up front so a reused form does not hand back the
             ' previous choice.
             produtoCodigo = ""
+            FocoInicialDefinido = False
             If ProdutosInsumos = False Then
                 ' Without ProdutosInsumos, products hidden from the menu are left out. With it,
                 ' every product of the store is listed.
@@ -371,7 +373,7 @@ Public Class FRM_Lista_Produtos
     Private Function TextoBuscaLike() As String
         ' Single quotes are doubled so the text fits inside the '%...%' literal. For example,
         ' O'Neil becomes O''Neil.
-        Return CStr(Util.Numero.banco(txtBuscaRapida.Text, False)).Replace("'", "''")
+        Return txtBuscaRapida.Text.Replace("'", "''")
     End Function
 #End Region
 
@@ -526,10 +528,13 @@ Public Class FRM_Lista_Produtos
     End Sub
 
     ''' <summary>
-    ''' This runs on every repaint, not only once, so focus is pulled back to the subgroup list or
-    ''' the search box each time the form is painted.
+    ''' Only the first paint after loading moves focus to the subgroup list or the search box;
+    ''' later repaints leave it where the user put it.
     ''' </summary>
     Private Sub FRM_Lista_Produtos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+
+        If FocoInicialDefinido Then Exit Sub
+        FocoInicialDefinido = True
 
         Select Case TipoBusca
             Case "Cardápio Fracionados"
