@@ -76,6 +76,10 @@ Partial Public Class FRM_Lista_Produtos
                 SelecaoBusca = "SELECT DISTINCT([Subgrupo]) FROM [Estoque] WHERE [Loja] = " & ConfigLoja & " AND ([Produto Composto] = 0 OR ([Produto Composto] = 1 AND Processado = 1)) and [ExibirComoAdicional]= 0  ORDER BY [Subgrupo]"
             End If
 
+            If TipoBusca = "Cardápio Fracionados" Then
+                SelecaoBusca = "SELECT DISTINCT([Subgrupo]) FROM [Estoque] WHERE [Loja] = " & FuncoesDados.Formata_Numerico_Dados(ConfigLoja) & " AND [Não Exibir no Cardápio] = 0 AND [Permitir Venda Fracionada] = 1  and [ExibirComoAdicional]= 0 ORDER BY [Subgrupo]"
+            End If
+
             ' The grid is filled here, before the per-mode Select Case below. Query changes made
             ' after this line do not reach this load.
             If Carrega_Grade(SelecaoBusca) = False Then
