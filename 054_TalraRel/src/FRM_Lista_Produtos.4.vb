@@ -244,9 +244,13 @@ Partial Public Class FRM_Lista_Produtos
         End Try
     End Sub
 
+    Private FocoInicialDefinido As Boolean
+
     Private Sub FRM_Lista_Produtos_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        ' Paint runs on every repaint, so focus goes back to the search box each time the form
-        ' redraws.
+        ' Only the first paint moves focus to the search box; later repaints leave it where the
+        ' user put it.
+        If FocoInicialDefinido Then Exit Sub
+        FocoInicialDefinido = True
         Me.txtBuscaRapida.Focus()
     End Sub
 
