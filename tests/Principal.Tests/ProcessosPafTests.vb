@@ -61,6 +61,29 @@ Public Class ProcessosPafTests
         End Try
     End Sub
 
+    ' A component kept in two stores under different names: the store's composition lists it once,
+    ' with the store's own row
+    <Fact>
+    Public Sub ComposicaoComInsumoDeOutraLoja()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (96973, 96974); DELETE FROM [Composições] WHERE [Código Composto] = 96973; " &
+                          "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade], [Produto Composto], [Processado]) VALUES (96973, 1, 'TESTE COMPOSTO LOJAS', 'UN', 1, 0), (96974, 1, 'TESTE INSUMO LOJA 1', 'KG', 0, 0), (96974, 2, 'TESTE INSUMO LOJA 2', 'KG', 0, 0); " &
+                          "INSERT INTO [Composições] ([LOJA], [Código Composto], [Código Composição], [Quantidade]) VALUES (1, 96973, 96974, 0.5)")
+        File.Delete("C:/Ms/SelleRioNet/TabComposto.txt")
+        Try
+            Using relatorio As New ProcPAF.FRM_RelatorioComposicoesPAF With {.ComVND = True}
+                Assert.Empty(Ambiente.FechandoMensagens(Sub()
+                                                             Assert.True(relatorio.FrmCarrega())
+                                                             relatorio.FrmTexto()
+                                                         End Sub))
+            End Using
+            Dim linhas = File.ReadAllLines("C:/Ms/SelleRioNet/TabComposto.txt").Where(Function(l) l.StartsWith("96973" & vbTab)).ToList()
+            Assert.Single(linhas)
+            Assert.StartsWith("96973" & vbTab & "96974" & vbTab & "TESTE INSUMO LOJA 1" & vbTab, linhas(0))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (96973, 96974); DELETE FROM [Composições] WHERE [Código Composto] = 96973")
+        End Try
+    End Sub
+
     ' The PAF-ECF identification is composed and sent to the ECF as a management report,
     ' whose first step compares the ECF's serial with the licence record: without one (none ships)
     ' it is refused there with the library's message and none of its lines reaches the printer
@@ -127,6 +150,50 @@ Public Class ProcessosPafTests
             Assert.Equal("69501", saida.SelectSingleNode("//n:det/n:prod/n:cProd", ns).InnerText)
             Assert.Equal("5926", saida.SelectSingleNode("//n:det/n:prod/n:CFOP", ns).InnerText)
             Assert.Equal(Today, CDate(Ambiente.Consulta("SELECT [DataNFeInsumo] FROM [Configurações Fechamento Caixa]").Rows(0)(0)).Date)
+        Finally
+            ClasseFuncoesGerais.ConfigLoja = loja
+            Config.ConfigCNPJ = cnpj
+            Config.Config_Caixa_Gera_NFe_Reclassificacao_Prod = False
+            Ambiente.Consulta(limpa & "UPDATE [Configurações Fechamento Caixa] SET [GeraNFeReclassProd] = NULL, [DataNFeInsumo] = NULL; UPDATE [NFe] SET [VersaoLayout] = NULL")
+        End Try
+    End Sub
+
+    ' The same notes from a sale the till logged locally ([ECF Log Local]), of an ingredient bought
+    ' by the box of 6 at 12.00: the entry note prices it by the unit, 2.00
+    <Fact>
+    Public Sub NotaDeEntradaDosInsumosDoLogLocalPeloPrecoUnitario()
+        Dim ontem As String = Today.AddDays(-1).ToString("yyyy-MM-dd")
+        Dim limpa As String = "DELETE FROM [Lojas] WHERE [Código Loja] = 695; DELETE FROM [Estoque] WHERE [Código Produto] IN (69501, 69502); DELETE FROM [Composições] WHERE [Código Composto] = 69501; " &
+                              "DELETE FROM [ECF Log Local] WHERE [Nº Loja] = 695; DELETE FROM [ECF Item Log Local] WHERE [Nº Loja] = 695; "
+        Ambiente.Consulta(limpa &
+                          "INSERT INTO [Lojas] ([Código Loja], [NOME LOJA], [Razão Social], [Estado], [Cidade], [CNPJ], [SERIE], [Num_NFe_Atual], [Endereço], [Número], [Bairro], [CEP], [DDD], [Telefone], [Inscrição Estadual]) " &
+                          "VALUES (695, 'LOJA 695', 'LOJA 695', 'SP', 'SAO PAULO', '69.500.000/0001-95', '1', '10', 'RUA AUGUSTA', 695, 'CONSOLACAO', '01305-000', '11', '3333-4444', '111.222.333.444'); " &
+                          "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade], [Produto Composto], [Preço Compra], [Dividido por], [Preço Venda], [Imposto], [Tributo], [COD_NCM]) VALUES " &
+                          "(69501, 695, 'TESTE COMPOSTO RECLASS', 'UN', 1, 0, NULL, 30, 18, 'T', '21069090'), (69502, 695, 'TESTE INSUMO RECLASS', 'UN', 0, 12, 6, 0, 18, 'T', '04061010'); " &
+                          "INSERT INTO [Composições] ([LOJA], [Código Composto], [Código Composição], [Quantidade]) VALUES (695, 69501, 69502, 1); " &
+                          "INSERT INTO [ECF Log Local] ([Nº Loja], [DATA MOVIMENTO], [coo], [CCF], [Nº Serie ECF], [Cancelado]) VALUES (695, '" & ontem & "', 6951, 6951, 'TESTE695', 'N'); " &
+                          "INSERT INTO [ECF Item Log Local] ([Nº Loja], [Data Movimento], [COO], [CCF], [Nº Serie ECF], [Código Item], [Quantidade], [Cancelado]) VALUES (695, '" & ontem & "', 6951, 6951, 'TESTE695', 69501, 2, 'N'); " &
+                          "UPDATE [Configurações Fechamento Caixa] SET [GeraNFeReclassProd] = '1', [DataNFeInsumo] = NULL; UPDATE [NFe] SET [VersaoLayout] = '4.00'")
+        Directory.CreateDirectory("C:/Ms/SelleRioNet/NF-e/Enviar")
+        For Each anterior In Directory.GetFiles("C:/Ms/SelleRioNet/NF-e/Enviar", "35????69500000000195*.xml")
+            File.Delete(anterior)
+        Next
+        Dim loja As String = ClasseFuncoesGerais.ConfigLoja
+        Dim cnpj As String = Config.ConfigCNPJ
+        Try
+            Dim cls As New ClasseFuncoesGerais
+            Assert.True(cls.ConfiguracaoMrCHEF(True, False))
+            ClasseFuncoesGerais.ConfigLoja = "695"
+            Config.ConfigCNPJ = "69.500.000/0001-95" ' the store's, as a passed licence check leaves it
+            Dim ok As Boolean
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() ok = New ProcPAF.claProcessosPAF With {.ComCLS = cls}.GeraNfeReclassificacaoProd())
+            Assert.True(ok, String.Join(" / ", mensagens))
+            Dim ns As New Xml.XmlNamespaceManager(New Xml.NameTable)
+            ns.AddNamespace("n", "http://www.portalfiscal.inf.br/nfe")
+            Dim entrada As New Xml.XmlDocument
+            entrada.Load(Directory.GetFiles("C:/Ms/SelleRioNet/NF-e/Enviar", "35????6950000000019555001000000011*.xml").Single())
+            Assert.Equal("69502", entrada.SelectSingleNode("//n:det/n:prod/n:cProd", ns).InnerText)
+            Assert.Equal(2D, CDec(Val(entrada.SelectSingleNode("//n:det/n:prod/n:vUnCom", ns).InnerText)))
         Finally
             ClasseFuncoesGerais.ConfigLoja = loja
             Config.ConfigCNPJ = cnpj
