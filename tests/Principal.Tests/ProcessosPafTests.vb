@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 Imports Xunit
 
 ''' <summary>
@@ -81,6 +82,31 @@ Public Class ProcessosPafTests
             Assert.StartsWith("96973" & vbTab & "96974" & vbTab & "TESTE INSUMO LOJA 1" & vbTab, linhas(0))
         Finally
             Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (96973, 96974); DELETE FROM [Composições] WHERE [Código Composto] = 96973")
+        End Try
+    End Sub
+
+    ' The product list (FuncoesAuxiliares.TelaCardapio) searched by name: only the store's products
+    ' whose name holds the typed text
+    <Fact>
+    Public Sub ProdutoProcuradoPeloNome()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (96981, 96982); " &
+                          "INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Grupo], [Subgrupo], [Não exibir no cardápio]) VALUES (96981, 1, 'TESTE BUSCA PAF', 'GRUPO PAF', 'SUBGRUPO PAF', 0), (96982, 1, 'TESTE OUTRO PAF', 'GRUPO PAF', 'SUBGRUPO PAF', 0)")
+        Try
+            Using lista As New ProcPAF.FRM_Lista_Produtos With {.IndiceBusca = 1, .TipoBusca = "Cardápio", .ProdutosInsumos = False}
+                Dim membros As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+                Dim campo = Function(nome As String) lista.GetType().GetProperty(nome, membros).GetValue(lista)
+                Dim mensagens = Ambiente.FechandoMensagens(Sub()
+                                                               lista.Show()
+                                                               campo("cbTipoBusca").SelectedIndex = 1
+                                                               campo("txtBuscaRapida").Text = "BUSCA PAF"
+                                                               lista.GetType().GetMethod("PesquisaFiltraGrade", membros).Invoke(lista, {False, False, False})
+                                                           End Sub)
+                Dim grade = campo("GridView1")
+                Assert.True(1 = grade.RowCount, String.Join(" / ", mensagens))
+                Assert.Equal("96981", CStr(grade.GetRowCellValue(0, "Código Produto")))
+            End Using
+        Finally
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (96981, 96982)")
         End Try
     End Sub
 
