@@ -126,18 +126,8 @@ Public Class MonitorTests
         Ambiente.Consulta("Execute Imprime_Monitor_Insert 90641, 'X-BURGUER', 2, 'SEM CEBOLA', 0, 0, '" & Ponto & "', 0, 12, 0, 0, 0, '', 0, 1, 'MESAS', 0, '" & Guid.NewGuid().ToString() & "'")
         Dim contador = CInt(Ambiente.Consulta("SELECT MAX([Contador Unico]) FROM [Monitor] WHERE [Local Impressão] = '" & Ponto & "'").Rows(0)(0))
         Dim pedido = CInt(Ambiente.Consulta("Execute Monitor_Numero_ID").Rows(0)(0))
-        Directory.CreateDirectory(Path.Combine(Ambiente.Pasta, "C:/KDS/orderinfo"))
 
-        Dim tela = CType(FormatterServices.GetUninitializedObject(GetType(Global.Monitor.FRM_Monitor)), Global.Monitor.FRM_Monitor)
-        GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(tela, Nothing)
-        For Each campo In GetType(Global.Monitor.FRM_Monitor).GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Where(Function(f) f.DeclaringType Is GetType(Global.Monitor.FRM_Monitor) AndAlso f.FieldType Is GetType(String))
-            If campo.GetValue(tela) Is Nothing Then campo.SetValue(tela, "")
-        Next
-        Chama(tela, "InitializeComponent")
-        ' the KDS mode's settings (INI [Monitor] Caminho; the production points as the bridge lists them)
-        GetType(Global.Monitor.FRM_Monitor).GetField("kdsCaminho").SetValue(tela, "C:\KDS\")
-        GetType(Global.Monitor.FRM_Monitor).GetField("kdsTempo").SetValue(tela, 5000)
-        GetType(Global.Monitor.FRM_Monitor).GetField("local", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(tela, "'" & Ponto & "'")
+        Dim tela = PonteKds()
         Try
             Dim mensagens = Ambiente.FechandoMensagens(Sub() Chama(tela, "kdsCarrega"))
             Assert.True(mensagens.Count = 0, String.Join(" / ", mensagens))
@@ -199,7 +189,7 @@ Public Class MonitorTests
         End Try
     End Sub
 
-    ''' <summary>The monitor in KDS mode for the test's production point, as the bridge's start leaves it.</summary>
+    ''' <summary>The monitor in KDS mode for the test's production point, as the bridge's start leaves it (INI [Monitor] Caminho; the production points as the bridge lists them).</summary>
     Private Shared Function PonteKds() As Global.Monitor.FRM_Monitor
         Dim tela = CType(FormatterServices.GetUninitializedObject(GetType(Global.Monitor.FRM_Monitor)), Global.Monitor.FRM_Monitor)
         GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(tela, Nothing)

@@ -123,24 +123,14 @@ Public Class FiscalTests
     <Fact>
     Public Sub SintegraDoMes()
         ' the licence holder's data, as a passed licence check leaves it
-        Config.ConfigCNPJ = "11222333000181"
-        Config.ConfigIE = "110042490114"
         Config.ConfigProprietarioLicenca = "LOJA 1 LTDA"
         Config.ConfigCidade = "SAO PAULO"
         Config.ConfigEndereco = "RUA DA LOJA"
         Config.ConfigNumero = "100"
         Config.ConfigCEP = "01002000"
-        Dim texto As String = ""
-        Dim mensagens = Tela.Abre(Of FRM_Sintegra)(Sub() FuncoesDados.TelaGeradorSintegra(False, False),
-            Sub(t)
-                CType(Membro(t, "txtAno"), NumericUpDown).Value = 2013
-                CType(Membro(t, "txtMes"), NumericUpDown).Value = 2
-                Clica(t, "btnMenuGeraTxtSintegra")
-                texto = If(CType(Membro(t, "rTxtSintegra"), Control).Text, "")
-            End Sub)
+        Dim linhas = SintegraDe(2013, 2)
         Dim cnpj = "11222333000181"
-        Dim linhas = texto.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
-        Assert.True(linhas.Length > 0 AndAlso linhas(0).StartsWith("10" & cnpj), String.Join(" / ", mensagens) & " | " & texto)
+        Assert.True(linhas.Length > 0 AndAlso linhas(0).StartsWith("10" & cnpj), String.Join(" | ", linhas))
         Assert.Contains(linhas, Function(l) l.StartsWith("11"))
         Assert.Contains(linhas, Function(l) l.StartsWith("90" & cnpj))
     End Sub
@@ -187,7 +177,8 @@ Public Class FiscalTests
     Private Shared ReadOnly BasesTP As String = String.Join(", ", Enumerable.Range(1, 16).Select(Function(n) "[Base Calculo TP " & n.ToString("00") & "]")) &
         ", [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Cancelamentos em ICMS], [Totalizador de Descontos em ICMS]"
 
-    ' The SINTEGRA file of a month as report 35's screen writes it, line by line
+    ' The SINTEGRA file of a month as report 35's screen writes it, line by line, for the
+    ' store's CNPJ and IE (the licence holder's data, as a passed licence check leaves it)
     Private Function SintegraDe(ano As Integer, mes As Integer) As String()
         Config.ConfigCNPJ = "11222333000181"
         Config.ConfigIE = "110042490114"
