@@ -40,7 +40,7 @@ Partial Public Class ClasseFuncoesGerais
                     ' Codes 999 and 997 are never recorded as products. Code 997 always goes to
                     ' commission, while 999 does so only when services are saved as products.
                     If Not TabelaItemCupom.Rows(ii1).Item("Código Item") = 999 And Not TabelaItemCupom.Rows(ii1).Item("Código Item") = 997 Then
-                        If ProdutoInserirCancelamento(Config.ConexaoDadosLocal, mesa, Config.ConfigUsuarioCodigo, TabelaItemCupom.Rows(ii1).Item("Código Item"), TabelaItemCupom.Rows(ii1).Item("Nome Item"), TabelaItemCupom.Rows(ii1).Item("Quantidade"), TabelaItemCupom.Rows(ii1).Item("Valor Unitario"), TabelaItemCupom.Rows(ii1).Item("Data"), 0, "CUPOM CANCELADO", 0, "", "", Config.ConfigPeriodo, Config.ConfigUsuarioNome, "ERRO NO RECEBIMENTO DA CONTA", TabelaCupom.Rows(0).Item("Nº Loja"), "", Date.Now, TabelaItemCupom.Rows(ii1).Item("Data"), Config.CupomPgto, True, TabelaItemCupom.Rows(0).Item("Numero Item"), False, guidVenda, Nothing, "", "") = False Then Exit Sub
+                        If TabelaCupom.Rows.Count = 0 OrElse ProdutoInserirCancelamento(Config.ConexaoDadosLocal, mesa, Config.ConfigUsuarioCodigo, TabelaItemCupom.Rows(ii1).Item("Código Item"), TabelaItemCupom.Rows(ii1).Item("Nome Item"), TabelaItemCupom.Rows(ii1).Item("Quantidade"), TabelaItemCupom.Rows(ii1).Item("Valor Unitario"), TabelaItemCupom.Rows(ii1).Item("Data"), 0, "CUPOM CANCELADO", 0, "", "", Config.ConfigPeriodo, Config.ConfigUsuarioNome, "ERRO NO RECEBIMENTO DA CONTA", TabelaCupom.Rows(0).Item("Nº Loja"), "", Date.Now, TabelaItemCupom.Rows(ii1).Item("Data"), Config.CupomPgto, True, TabelaItemCupom.Rows(ii1).Item("Numero Item"), False, guidVenda, Nothing, "", "") = False Then Exit Sub
                     ElseIf Config.Config_Vendas_GravarServicoComoProduto = True Or TabelaItemCupom.Rows(ii1).Item("Código Item") = 997 Then
                         If Not ComissaoPagamentoInsert(Config.ConexaoDadosLocal, FrmVenda, Config.ConfigUsuarioCodigo, Now, Config.CupomPgto, TabelaItemCupom.Rows(ii1).Item("Valor Unitario") * TabelaItemCupom.Rows(ii1).Item("Quantidade"), Config.ConfigUsuarioNome, False, mesa, False, Nothing, guidVenda, cancelamento) Then Exit Sub
                     End If
@@ -170,24 +170,26 @@ Partial Public Class ClasseFuncoesGerais
         ' handle.exe is started by name, so it has to be found in the working directory or the
         ' PATH.
         processHandler.StartInfo.FileName = "handle.exe"
-        processHandler.StartInfo.Arguments = nomeArquivo + Convert.ToString(" /accepteula")
+        processHandler.StartInfo.Arguments = """" + nomeArquivo + """" + Convert.ToString(" /accepteula")
         processHandler.StartInfo.UseShellExecute = False
         processHandler.StartInfo.RedirectStandardOutput = True
         processHandler.StartInfo.CreateNoWindow = True
         processHandler.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         processHandler.Start()
-        processHandler.WaitForExit()
         output = processHandler.StandardOutput.ReadToEnd
+        processHandler.WaitForExit()
+        processHandler.Dispose()
 
         ' Captures the digits following "pid:" in the tool output, one match per process holding
         ' the file.
         pattern = "(?<=\s+pid:\s+)\b(\d+)\b(?=\s+)"
         For Each verrouille As Match In Regex.Matches(output, pattern)
             ' Throws if the process has exited since the tool ran.
-            Dim processo As Process = Diagnostics.Process.GetProcessById(Integer.Parse(verrouille.Value))
+            Using processo As Process = Diagnostics.Process.GetProcessById(Integer.Parse(verrouille.Value))
             pidProcess = String.Format("{0} - Processo: {1}", DateTime.Now, processo.ProcessName) + Environment.NewLine
             pidProcess &= "Texto do processo: " & processo.ToString()
             File.AppendAllText(Path.Combine(Environment.CurrentDirectory, "Logs", "logNFCe.log"), pidProcess)
+            End Using
         Next
 
     End Sub
@@ -197,7 +199,7 @@ Partial Public Class ClasseFuncoesGerais
 
         Try
 
-            Dim con As New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            Using con As New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             Dim com As SqlClient.SqlCommand = con.CreateCommand
             con.Open()
 
@@ -227,6 +229,7 @@ Partial Public Class ClasseFuncoesGerais
             com.Parameters.Clear()
 
             con.Close()
+            End Using
 
         Catch ex As Exception
             cErro.GravaLogErro(ex, Me, "", False)
@@ -336,7 +339,9 @@ Partial Public Class ClasseFuncoesGerais
             Dim param As System.Data.SqlClient.SqlParameter = New System.Data.SqlClient.SqlParameter("@GuidVenda", guidVenda)
             cmd.Parameters.Add(param)
 
+            Using con
             dr = cmd.ExecuteReader()
+            Using dr
             While dr.Read()
 
                 If dr("TotalPontoTroca").ToString <> "" Then
@@ -364,8 +369,10 @@ Partial Public Class ClasseFuncoesGerais
                 PontosResgate = C_intCampo(dr("TotalPontoTroca").ToString)
 
             End While
+            End Using
 
             con.Close()
+            End Using
 
         Catch ex As Exception
             cErro.GravaLogErro(ex, Nothing, "Erro ao calcular desconto do fidelidade web - Motivo: " & ex.Message & " - Tempo:" & DateTime.Now.Subtract(DateTime.Now).ToString & ";ERRO", True)
@@ -396,13 +403,17 @@ Partial Public Class ClasseFuncoesGerais
             Dim param As System.Data.SqlClient.SqlParameter = New System.Data.SqlClient.SqlParameter("@GuidVenda", guidVenda)
             cmd.Parameters.Add(param)
 
+            Using con
             dr = cmd.ExecuteReader()
+            Using dr
             While dr.Read()
                 ' Only the points are read here. Discount values are left untouched.
                 PontosResgate = C_intCampo(dr("TotalPontoTroca").ToString)
             End While
+            End Using
 
             con.Close()
+            End Using
 
         Catch ex As Exception
             cErro.GravaLogErro(ex, Nothing, "Erro ao calcular desconto do fidelidade web - Motivo: " & ex.Message & " - Tempo:" & DateTime.Now.Subtract(DateTime.Now).ToString & ";ERRO", True)
