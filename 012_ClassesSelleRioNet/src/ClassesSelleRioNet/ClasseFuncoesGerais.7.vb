@@ -17,10 +17,10 @@ Partial Public Class ClasseFuncoesGerais
     ''' </summary>
     Private Sub LerConfiguracoesCartao(ByVal ConexaoBD As String)
         Try
-            ' The result is typed Object, so Tables, Rows and each column lookup bind only at run
+            ' The result is typed DataSet, but each column is looked up by name only at run
             ' time. A renamed or missing column raises an exception on its own line, not at
             ' compile time.
-            Using DsImportacao As Object = RetornaDataSet(ConexaoBD, "Execute Configuracoes_Cartao_Seleciona", False, True)
+            Using DsImportacao As System.Data.DataSet = RetornaDataSet(ConexaoBD, "Execute Configuracoes_Cartao_Seleciona", False, True)
                 ' When the procedure returns no rows, Config is left as it was, so earlier values
                 ' or defaults stay in force. Only row 0 is read, and any further rows are ignored.
                 If DsImportacao.Tables(0).Rows.Count <> 0 Then
