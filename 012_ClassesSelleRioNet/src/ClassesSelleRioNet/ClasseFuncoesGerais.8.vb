@@ -15,9 +15,9 @@ Partial Public Class ClasseFuncoesGerais
     ''' </summary>
     Private Sub LerConfiguracoesEmail(ByVal ConexaoBD As String)
         Try
-            ' The DataSet is late-bound (Object), so Tables and Rows are resolved at run time and
-            ' a missing column only fails when the line runs.
-            Using ds As Object = RetornaDataSet(ConexaoBD, "Execute CONFIG_EMAIL_Filtrar", False, True)
+            ' Columns are looked up by name at run time, so a missing column only fails when the
+            ' line runs.
+            Using ds As System.Data.DataSet = RetornaDataSet(ConexaoBD, "Execute CONFIG_EMAIL_Filtrar", False, True)
                 If ds.Tables(0).Rows.Count <> 0 Then
                     If Not IsDBNull(ds.Tables(0).Rows(0)("SERVIDOR")) Then Config.Config_Email_SmtpServer = Convert.ToString(ds.Tables(0).Rows(0)("SERVIDOR"))
                     If Not IsDBNull(ds.Tables(0).Rows(0)("REMETENTE")) Then Config.Config_Email_SmtpRemetente = Convert.ToString(ds.Tables(0).Rows(0)("REMETENTE"))
@@ -48,7 +48,7 @@ Partial Public Class ClasseFuncoesGerais
     ''' </summary>
     Private Sub LerConfiguracoesFiscais(ByVal ConexaoBD As String)
         Try
-            Using ds As Object = RetornaDataSet(ConexaoBD, "Execute Configuracoes_Fiscais_Seleciona", False, True)
+            Using ds As System.Data.DataSet = RetornaDataSet(ConexaoBD, "Execute Configuracoes_Fiscais_Seleciona", False, True)
                 If ds.Tables(0).Rows.Count <> 0 Then
                     If Not IsDBNull(ds.Tables(0).Rows(0)("MultiplosPISeCOFINSporProduto")) Then Config.Config_Fiscal_Permitir_Multiplos_Pis_Cofins_Por_Produto = Convert.ToBoolean(ds.Tables(0).Rows(0)("MultiplosPISeCOFINSporProduto"))
                 Else
@@ -64,7 +64,7 @@ Partial Public Class ClasseFuncoesGerais
     ''' </summary>
     Private Sub LerConfiguracoesNFe(ByVal ConexaoBD As String)
         Try
-            Using ds As Object = RetornaDataSet(ConexaoBD, "SELECT * FROM [NFe]", False, True)
+            Using ds As System.Data.DataSet = RetornaDataSet(ConexaoBD, "SELECT * FROM [NFe]", False, True)
                 If ds.Tables(0).Rows.Count <> 0 Then
                     If Not IsDBNull(ds.Tables(0).Rows(0)("VersaoEmissor")) Then Config.ConfigVersaoEmissorNFe = Convert.ToString(ds.Tables(0).Rows(0)("VersaoEmissor"))
                 Else
@@ -156,7 +156,7 @@ Partial Public Class ClasseFuncoesGerais
             Retorno45 = ""
             Retorno46 = ""
             Retorno47 = ""
-            Retorno47 = ""
+            Retorno48 = ""
             Retorno49 = ""
             Retorno50 = ""
             Retorno51 = ""
