@@ -84,11 +84,14 @@ Partial Public Class ClasseFuncoesGerais
                 ' A timeout of 0 makes ADO.NET wait indefinitely, so a blocked status table stalls
                 ' the terminal instead of failing.
                 cmR.CommandTimeout = 0
-                'Abre a Conexão
-                cmR.Connection.Open()
-                cmR.ExecuteNonQuery()
-                'FECHA CONEXAO
-                cmR.Connection.Close()
+                Try
+                    'Abre a Conexão
+                    cmR.Connection.Open()
+                    cmR.ExecuteNonQuery()
+                Finally
+                    'FECHA CONEXAO
+                    cmR.Connection.Close()
+                End Try
             End If
 
 
@@ -170,6 +173,7 @@ Partial Public Class ClasseFuncoesGerais
             Return True
 
         Catch ex As Exception
+            If cn IsNot Nothing Then cn.Close()
             Result = False
         End Try
 
@@ -199,7 +203,7 @@ Partial Public Class ClasseFuncoesGerais
                     CmdTP = "Execute Status_Entrega_Delete "
                     CmdTP += crtNumero(arzNumero)
                     CmdTP += "," & crtNumero(arzTerminal)
-                Case "CONTINGÊNCIA"
+                Case "CONTINGÊNCIA", "CONTINGÊNCIA TOUCH"
                     CmdTP = "Execute Status_Balcao_Delete "
                     CmdTP += crtNumero(arzNumero)
                     CmdTP += "," & crtNumero(arzTerminal)
@@ -354,6 +358,7 @@ Partial Public Class ClasseFuncoesGerais
             Return True
 
         Catch exErro As System.Exception
+            If cn IsNot Nothing Then cn.Close()
             'GRAVA LOG
             Call GravaLog("Tempo:" & DateTime.Now.Subtract(Tempo).ToString & ";ERRO", False, True)
 
