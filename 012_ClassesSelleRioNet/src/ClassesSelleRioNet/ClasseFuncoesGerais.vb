@@ -579,6 +579,7 @@ Partial Public Class ClasseFuncoesGerais
             File.WriteAllLines(bematechIni, listaProt)
 
         End If
+        Return True
 
     End Function
 
@@ -592,6 +593,7 @@ Partial Public Class ClasseFuncoesGerais
         For i As Integer = 1 To 16
             Util.ConfigFile.Gravar("Aliquotas", "Aliquota" + i.ToString.PadLeft(2, "0"c), "", bematechIni)
         Next
+        Return True
 
     End Function
 
@@ -614,6 +616,7 @@ Partial Public Class ClasseFuncoesGerais
             Util.ConfigFile.Gravar("Aliquotas", "Aliquota" + i.ToString.PadLeft(2, "0"c), valorIcms, bematechIni)
 
         Next
+        Return True
 
     End Function
 
