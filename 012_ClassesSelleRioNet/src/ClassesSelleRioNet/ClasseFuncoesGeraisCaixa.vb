@@ -319,6 +319,9 @@ Partial Public Class ClasseFuncoesGerais
 
                 If Not CopyBackupBasesSQL(PathFuncao, caminhosDB) Then
                     MsgBox("Erro ao tentar copiar banco (" & NomeBase & ") ! ", MsgBoxStyle.Critical + MsgBoxStyle.ApplicationModal, Configuracoes.Config.paf_nome)
+                    If Not DBUtil.AtacharSQL(NomeBase, caminhosDB.Tables(0).Rows(0)("FILENAME").ToString().Trim(), caminhosDB.Tables(0).Rows(1)("FILENAME").ToString().Trim()) Then
+                        MsgBox("Erro ao tentar atachar banco !", MsgBoxStyle.Critical + MsgBoxStyle.ApplicationModal, Configuracoes.Config.paf_nome)
+                    End If
                     Exit Function
                 End If
 
@@ -330,6 +333,7 @@ Partial Public Class ClasseFuncoesGerais
                     MsgBox("Erro ao tentar atachar banco !", MsgBoxStyle.Critical + MsgBoxStyle.ApplicationModal, Configuracoes.Config.paf_nome)
                     Exit Function
                 End If
+                GerarBackupBD = True
             End If
 
         End Using
