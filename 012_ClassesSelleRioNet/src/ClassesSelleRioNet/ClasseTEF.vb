@@ -235,8 +235,11 @@ SEGUE_PENDENCIA_CNF:
 
             If Not IO.File.Exists(Config_Caminho_TEF & Config_TEF_RESP & "\intpos.sts") Then
                 Tempo = 0
+                If CodigoDeslocamento > 0 Then Exit Function
+                CodigoDeslocamento = 1
                 If Not System.IO.File.Exists(CaminhoAplicativo_TEF & Aplicativo_TEF) Then
                     MsgBox("O gerenciador padrão não foi encontrado !", MsgBoxStyle.Critical, "TEF")
+                    Exit Function
                 Else
                     MsgBox("O gerenciador padrão não está ativo e será ativado automaticamente !", MsgBoxStyle.Information, "TEF")
                     Shell(CaminhoAplicativo_TEF & Aplicativo_TEF, AppWinStyle.MinimizedFocus, False)
@@ -253,6 +256,7 @@ SEGUE_PENDENCIA_CNF:
             Catch ex As Exception
             End Try
             LimpaTabelaRetornoTEF()
+            Confirma_TEF = True
         End If
     End Function
 
@@ -293,8 +297,8 @@ Final:
     End Function
 
     Public Function LimpaTabelaRetornoTEF() As Boolean
-        If ComCLS.DeletaRegistro(Configuracoes.Config.ConexaoMDB, "Exec RetornoTEF_Delete", False) Then
-            LimpaTabelaRetornoTEF = False
+        If Not ComCLS.DeletaRegistro(Configuracoes.Config.ConexaoMDB, "Exec RetornoTEF_Delete", False) Then
+            Return False
         End If
         LimpaTabelaRetornoTEF = True
     End Function
@@ -354,6 +358,7 @@ Final:
 
         Funcao_ADM_TEF = False
 
+        Dim Tentativas As Integer = 0
         Call CaminhoTEF(TipoTef)
 REESCREVE_ARQUIVO:
         On Error GoTo FINAL
@@ -375,13 +380,17 @@ REESCREVE_ARQUIVO:
         REQCRT &= "999-999 = 0"
 
         If Not Grava_Arquivo_Texto(Config_Caminho_TEF & Config_TEF_REQ & "\intpos.tmp", REQCRT) Then
+            Exit Function
         End If
 
-        Renomeia_Arquivo_TEF(Config_Caminho_TEF & Config_TEF_REQ & "\intpos.tmp", Config_Caminho_TEF & Config_TEF_REQ & "\intpos." & Terminal_TEF)
+        If Not Renomeia_Arquivo_TEF(Config_Caminho_TEF & Config_TEF_REQ & "\intpos.tmp", Config_Caminho_TEF & Config_TEF_REQ & "\intpos." & Terminal_TEF) Then Exit Function
         Funcao_ADM_TEF = True
         Exit Function
 FINAL:
+        Tentativas += 1
+        If Tentativas > 50 Then Exit Function
         If IO.File.Exists(Config_Caminho_TEF & Config_TEF_RESP & "\intpos." & Terminal_TEF) Then Kill(Config_Caminho_TEF & Config_TEF_RESP & "\intpos." & Terminal_TEF)
+        Sleep(200)
         Resume REESCREVE_ARQUIVO
     End Function
 
@@ -396,6 +405,7 @@ FINAL:
 
             Dim tempo As Integer
             Dim REQATV As String
+            Dim TentativasKill As Integer = 0
             tempo = 0
 
 REENVIO:        'A primeira vez manda para verificar se está no ar
@@ -403,6 +413,9 @@ REENVIO:        'A primeira vez manda para verificar se está no ar
             Try
                 If IO.File.Exists(Config_Caminho_TEF & Config_TEF_REQ & "\intpos." & Terminal_TEF) Then Kill(Config_Caminho_TEF & Config_TEF_REQ & "\intpos." & Terminal_TEF)
             Catch ex As Exception
+                TentativasKill += 1
+                If TentativasKill >= 200 Then GoTo FINAL
+                Sleep(200)
                 GoTo REENVIO
             End Try
 
@@ -563,6 +576,7 @@ FINAL:
 
         Catch ex As Exception
             Grava_Tef = False
+            Exit Function
         End Try
 
         Grava_Tef = True
@@ -726,8 +740,11 @@ SEGUE_NCF:
 
             If Not IO.File.Exists(Config_Caminho_TEF & Config_TEF_RESP & "\intpos.sts") Then
                 Tempo = "0"
+                If CodigoDeslocamento > 0 Then Exit Function
+                CodigoDeslocamento = 1
                 If Not IO.File.Exists(CaminhoAplicativo_TEF & Aplicativo_TEF) Then
                     MsgBox("O gerenciador padrão não foi encontrado !", MsgBoxStyle.Critical, "TEF")
+                    Exit Function
                 Else
                     MsgBox("O gerenciador padrão não está ativo e será ativado automaticamente !", MsgBoxStyle.Information, "TEF")
                     Shell(CaminhoAplicativo_TEF & Aplicativo_TEF, AppWinStyle.MinimizedFocus, False)
@@ -754,12 +771,12 @@ SEGUE_NCF:
         If IO.File.Exists(Config_Caminho_TEF & Config_TEF_RESP & "\intpos." & Terminal_TEF) Then Kill(Config_Caminho_TEF & Config_TEF_RESP & "\intpos." & Terminal_TEF)
 
         REQCNF = ""
-        REQCNF &= "000-000 = NCN"
-        REQCNF &= "001-000 = " & CStr(Funcao_Gera_Identificacao())
-        REQCNF &= "010-000 = AMEX"
-        REQCNF &= "012-000 = 546942"
-        REQCNF &= "022-000 = 07082002"
-        REQCNF &= "023-000 = 214102"
+        REQCNF &= "000-000 = NCN" & vbNewLine
+        REQCNF &= "001-000 = " & CStr(Funcao_Gera_Identificacao()) & vbNewLine
+        REQCNF &= "010-000 = " & Localiza_Conteudo_TEF("010-000") & vbNewLine
+        REQCNF &= "012-000 = " & Localiza_Conteudo_TEF("012-000") & vbNewLine
+        REQCNF &= "022-000 = " & Localiza_Conteudo_TEF("022-000") & vbNewLine
+        REQCNF &= "023-000 = " & Localiza_Conteudo_TEF("023-000") & vbNewLine
         REQCNF &= "999-999 = 0"
 
         '--------------------------------------
@@ -902,10 +919,10 @@ CONTUNUA:
                 'FIM DO TESTE
             End If
         End If
-        If Resposta_Denegada <> "" Then
+        If Resposta_Denegada = "" Then
             RedeTEF = Localiza_Conteudo_TEF("028-000")
         Else
-            Resposta_Denegada = RedeTEF
+            RedeTEF = Resposta_Denegada
         End If
         If RedeTEF = "NAO ENCONTRADO" Then
             Verifica_Aprovacao_TEF = False
@@ -923,8 +940,9 @@ CONTUNUA:
                         If IO.File.Exists(Config_Caminho_TEF & Config_TEF_RESP & "\intpos." & Terminal_TEF) Then Kill(Config_Caminho_TEF & Config_TEF_RESP & "\intpos." & Terminal_TEF)
                         Resposta_Negativa_TEF = "OPERAÇÃO NÃO AUTORIZADA..."
                         Verifica_Aprovacao_TEF = False
+                    Else
+                        Verifica_Aprovacao_TEF = True
                     End If
-                    Verifica_Aprovacao_TEF = True
                 End If
             End If
         End If
@@ -1174,7 +1192,7 @@ ERRO:
                         If Rede <> "NAO ENCONTRADO" AndAlso Val(Rede) > 0 Then
 
 REDO:
-                            If Not Verifica_GP_Ativo(TipoTEF) Then GoTo REDO
+                            If Not Verifica_GP_Ativo(TipoTEF) Then Exit Function
 
                             If InStr(UCase(Aplicativo_TEF), "SITEF") > 0 Or _
                              InStr(UCase(Aplicativo_TEF), "INTEGRADORTEF-IP.EXE") > 0 Then
@@ -1220,7 +1238,7 @@ REDO:
                 If Rede <> "NAO ENCONTRADO" Then
                     If Val(Rede) > 0 Then
 REGP:
-                        If Not Verifica_GP_Ativo(TipoTEF) Then GoTo REGP
+                        If Not Verifica_GP_Ativo(TipoTEF) Then Exit Function
                         Nao_Confirma_TEF(TipoTEF, "", "")
                         Verifica_Pendencias = True
 
