@@ -113,7 +113,7 @@ Public Class E2
                                                     Descricao, _
                                                     Unidade, _
                                                     MensuracaoEstoque, _
-                                                    Util.Texto.LimparTexto(Util.Texto.FormataPreco(QuantidadeEstoque.ToString()))})
+                                                    Util.Texto.LimparTexto(Util.Texto.FormataPreco(QuantidadeEstoque.ToString())).PadLeft(9, "0"c)})
 
     End Function
 
