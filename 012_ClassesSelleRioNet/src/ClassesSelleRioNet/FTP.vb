@@ -30,18 +30,18 @@ Public Class FTP
         dsServidor = FTPFlexivel.ComCLS.RetornaDataSet(Configuracoes.Config.ConexaoDadosLocal, sSQL, False, True)
 
         For i = 0 To dsServidor.Tables(0).Rows.Count - 1
-            If Not (IsDBNull(dsServidor.Tables(0).Rows(0).Item("Servidor"))) Then
-                Dominio = Convert.ToString(dsServidor.Tables(0).Rows(0).Item("Servidor"))
+            If Not (IsDBNull(dsServidor.Tables(0).Rows(i).Item("Servidor"))) Then
+                Dominio = Convert.ToString(dsServidor.Tables(0).Rows(i).Item("Servidor"))
             End If
-            If Not (IsDBNull(dsServidor.Tables(0).Rows(0).Item("Usuario"))) Then
-                Usuario = Convert.ToString(dsServidor.Tables(0).Rows(0).Item("Usuario"))
+            If Not (IsDBNull(dsServidor.Tables(0).Rows(i).Item("Usuario"))) Then
+                Usuario = Convert.ToString(dsServidor.Tables(0).Rows(i).Item("Usuario"))
             End If
-            If Not (IsDBNull(dsServidor.Tables(0).Rows(0).Item("Senha"))) Then
-                Senha = Convert.ToString(dsServidor.Tables(0).Rows(0).Item("Senha"))
+            If Not (IsDBNull(dsServidor.Tables(0).Rows(i).Item("Senha"))) Then
+                Senha = Convert.ToString(dsServidor.Tables(0).Rows(i).Item("Senha"))
             End If
             ' A NULL, zero or negative port is stored as 0.
-            If (Not (IsDBNull(dsServidor.Tables(0).Rows(0).Item("Porta"))) AndAlso dsServidor.Tables(0).Rows(0).Item("Porta") > 0) Then
-                Porta = Convert.ToInt32(dsServidor.Tables(0).Rows(0).Item("Porta").ToString())
+            If (Not (IsDBNull(dsServidor.Tables(0).Rows(i).Item("Porta"))) AndAlso dsServidor.Tables(0).Rows(i).Item("Porta") > 0) Then
+                Porta = Convert.ToInt32(dsServidor.Tables(0).Rows(i).Item("Porta").ToString())
             Else
                 Porta = 0
             End If
