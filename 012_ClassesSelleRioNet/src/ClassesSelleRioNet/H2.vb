@@ -11,7 +11,7 @@ Public Class H2
 
     ''' <summary>
     ''' Assigns through the properties with no checks. A null string does not throw; it becomes an
-    ''' empty value, blank-padded where the format gives a width.
+    ''' empty value, blank- or zero-padded where the line gives the field a width.
     ''' </summary>
     Sub New(ByVal pIdentificacaoCredenciadoraCartao As String, ByVal pNumeroFabricacao As String, ByVal pMFAdicional As String, _
             ByVal pTipoEcf As String, ByVal pMarcaEcf As String, ByVal pModeloEcf As String, ByVal pCoo As Integer, ByVal pCcf As Integer, _
@@ -161,29 +161,29 @@ Public Class H2
     End Property
 
     Function GerarTextoFormatado() As String
-        ' Coo and Ccf are Integers, so D6 zero-pads them: a Ccf of 15 prints as "000015". Field
-        ' {6} has a positive width and is padded on the left, while the other widths pad on the
-        ' right. MFAdicional has no width and goes in as given.
+        ' Coo and Ccf are Integers, so D6 zero-pads them: a Ccf of 15 prints as "000015". The text
+        ' fields with a width are padded on the right, and the numeric strings are zero-padded on
+        ' the left by PreencherZeros. MFAdicional has no width and goes in as given.
         Dim formatoA01 As String = "{0}" _
-                               & "{1:D14}" _
+                               & "{1}" _
                                & "{2,-20}" _
                                & "{3}" _
                                & "{4,-7}" _
                                & "{5,-20}" _
-                               & "{6,20}" _
+                               & "{6,-20}" _
                                & "{7:D6}" _
                                & "{8:D6}" _
-                               & "{9:D13}" _
+                               & "{9}" _
                                & "{10,-8}" _
-                               & "{11:D14}" _
-                               & "{12:D7}"
+                               & "{11}" _
+                               & "{12}"
 
         ' The array order is the column order of the line, so moving a property here moves its
         ' column. ValorTroco.ToString() uses the current culture before FormataPreco sees it.
         ' DataTroco is not passed through LimparTexto, unlike the dates in the other records, so
         ' it is written exactly as stored.
         GerarTextoFormatado = String.Format(formatoA01, New Object() {TipoRegistro, _
-                                                    IdentificacaoCredenciadoraCartao, _
+                                                    PreencherZeros(IdentificacaoCredenciadoraCartao, 14), _
                                                     NumeroFabricacao, _
                                                     MFAdicional, _
                                                     TipoEcf, _
@@ -191,11 +191,15 @@ Public Class H2
                                                     ModeloEcf, _
                                                     Coo, _
                                                     Ccf, _
-                                                    Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorTroco.ToString())), _
+                                                    PreencherZeros(Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorTroco.ToString())), 13), _
                                                     DataTroco, _
-                                                    Cpf, _
-                                                    Titulo})
+                                                    PreencherZeros(Cpf, 14), _
+                                                    PreencherZeros(Titulo, 7)})
 
+    End Function
+
+    Private Shared Function PreencherZeros(ByVal valor As String, ByVal tamanho As Integer) As String
+        Return If(valor, String.Empty).PadLeft(tamanho, "0"c)
     End Function
 
 End Class
