@@ -147,15 +147,15 @@ Public Class P2
         ' receives depends on the thread's culture. Keep this array in the same order as the
         ' placeholders, because {n} refers to position n here.
         GerarTextoFormatado = String.Format(formatoA01, New Object() {TipoRegistro, _
-                                                    Util.Texto.LimparTexto(Cnpj), _
+                                                    Util.Texto.LimparTexto(Cnpj).PadLeft(14, "0"c), _
                                                     Util.Texto.LimparTexto(Codigo), _
                                                     Descricao, _
                                                     Unidade, _
                                                     Iat, _
                                                     Ippt, _
                                                     SituacaoTributaria, _
-                                                    Util.Texto.LimparTexto(Util.Texto.FormataPreco(Aliquota.ToString())), _
-                                                    Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorUnitario.ToString()))})
+                                                    Util.Texto.LimparTexto(Util.Texto.FormataPreco(Aliquota.ToString())).PadLeft(4, "0"c), _
+                                                    Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorUnitario.ToString())).PadLeft(12, "0"c)})
 
     End Function
 
