@@ -274,11 +274,11 @@ Public Class R01
                                                     Util.Texto.LimparTexto(DataInstalacaoSB), _
                                                     Util.Texto.LimparTexto(HorarioInstalacaoSB), _
                                                     NumeroSequencialEcf, _
-                                                    Util.Texto.LimparTexto(CnpjUsuario), _
+                                                    If(Util.Texto.LimparTexto(CnpjUsuario), "").PadLeft(14, "0"c), _
                                                     Util.Texto.LimparTexto(InscricaoEstadualUsuario), _
-                                                    Util.Texto.LimparTexto(CnpjDesenvolvedora), _
+                                                    If(Util.Texto.LimparTexto(CnpjDesenvolvedora), "").PadLeft(14, "0"c), _
                                                     Util.Texto.LimparTexto(InscricaoEstadualDesenvolvedora), _
-                                                    Util.Texto.LimparTexto(InscricaoMunicipalDesenvolvedora), _
+                                                    If(Util.Texto.LimparTexto(InscricaoMunicipalDesenvolvedora), "").PadLeft(14, "0"c), _
                                                     DenominacaoEmpresaDesenvolvedora, _
                                                     NomePafEcf, _
                                                     VersaoPafEcf, _
