@@ -27,7 +27,7 @@ Public Class R03
                             ModeloEcf, _
                             NumeroUsuario, _
                             Crz, _
-                            Util.Texto.LimparTexto(Util.Texto.FormataPreco(TotalizadorParcial.ToString)), _
+                            TotalizadorParcial, _
                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorAcumulado.ToString)))
     End Function
 End Class
