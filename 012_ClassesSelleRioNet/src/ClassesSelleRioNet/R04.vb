@@ -34,7 +34,7 @@ Public Class R04
         ' as forty spaces. Decimal.ToString follows the current thread culture, so the decimal
         ' separator FormataPreco receives depends on it. The indicator fields have no width and
         ' must arrive at their final size.
-        Return String.Format("{0}{1,-20}{2}{3,-20}{4:D2}{5:D6}{6:D6}{7,-8}{8:D14}{9:D13}{10}{11:D13}{12},{13:D14}{14}{15:D13}{16}{17,-40}{18:D14}", _
+        Return String.Format("{0}{1,-20}{2}{3,-20}{4:D2}{5:D6}{6:D6}{7,-8}{8:D14}{9:D13}{10}{11:D13}{12}{13:D14}{14}{15:D13}{16}{17,-40}{18:D14}", _
                              TipoRegistro, _
                              NumeroFabricacao, _
                              MFAdicional, _
