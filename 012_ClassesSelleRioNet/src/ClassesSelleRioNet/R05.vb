@@ -39,7 +39,7 @@ Public Class R05
         ' and Unidade are space-padded to 14, 100 and 3 characters, but longer text is not cut and
         ' pushes every following field. Iat, Ippt and the two decimal-place counts are written
         ' with no width. A count of 10 adds a character and shifts the end of the line.
-        Return String.Format("{0}{1,-20}{2}{3,-20}{4:D2}{5:D6}{6:D6}{7:D3}{8,-14}{9,-100}{10:D7}{11,-3}{12:D8},{13:D8}{14:D8}{15:D14}{16}{17}{18:D7}{19:D13}{20:D13}{21}{22}{23}{24}", _
+        Return String.Format("{0}{1,-20}{2}{3,-20}{4:D2}{5:D6}{6:D6}{7:D3}{8,-14}{9,-100}{10:D7}{11,-3}{12:D8}{13:D8}{14:D8}{15:D14}{16}{17}{18:D7}{19:D13}{20:D13}{21}{22}{23}{24}", _
            TipoRegistro, _
            NumeroFabricacao, _
            MFAdicional, _
