@@ -181,6 +181,7 @@ Public MustInherit Class TEFDiscadoCommunicator
                                 _resultado.MensagemOperador = msgOperador.ToString
                             End If
                         Catch ex As TEFException
+                            Me.SalvarRetornoTEF(retornoGP)
                             Me.AnularTransacaoPendente()
                         End Try
                     End If
@@ -603,7 +604,7 @@ Public MustInherit Class TEFDiscadoCommunicator
         End If
         ''
         Dim NSU = retornoGP.SingleOrDefault(Function(item) item.Codigo = CODIGO_NSU)
-        If NSU Is Nothing And Not retornoGP.Any(Function(item) item.Codigo = CODIGO_STATUS_TRANSACAO And item.Conteudo = "0") Then
+        If NSU Is Nothing Then
             Throw New TEFException("NÃO FOI POSSÍVEL ENVIAR CONFIRMAÇÃO...")
         End If
         ''
@@ -616,7 +617,7 @@ Public MustInherit Class TEFDiscadoCommunicator
         Numero_Gerado = GerarIdentificacao()
         ComCLS.Insere_TEF(valorTransacao.Conteudo, "", "CRIA CONFIRMACAO TEF", Numero_Gerado)
         conteudoRequisicao.AppendLine(String.Format("{0} = {1}", CODIGO_TIPO_OPERACAO, "CNF"))
-        conteudoRequisicao.AppendLine(String.Format("{0} = {1}", CODIGO_IDENTIFICACAO_TRANSACAO, GerarIdentificacao))
+        conteudoRequisicao.AppendLine(String.Format("{0} = {1}", CODIGO_IDENTIFICACAO_TRANSACAO, Numero_Gerado))
         conteudoRequisicao.AppendLine(String.Format("010-000 = {0}", valorTransacao.Conteudo))
         conteudoRequisicao.AppendLine(String.Format("{0} = {1}", CODIGO_NSU, NSU.Conteudo))
         conteudoRequisicao.AppendLine(String.Format("027-000 = {0}", messageOperadorStr))
@@ -722,8 +723,7 @@ Public MustInherit Class TEFDiscadoCommunicator
         Dim qtdeTentativas As Integer = 0
         Do While qtdeTentativas < 50
             Try
-                Me.RenomearArquivo(nomeCompletoArquivoRequisicao, Me.Configuracao.NomeCompletoArquivoPadraoSolicitacao)
-                Return True
+                Return Me.RenomearArquivo(nomeCompletoArquivoRequisicao, Me.Configuracao.NomeCompletoArquivoPadraoSolicitacao)
             Catch ex As Exception
                 Thread.Sleep(200)
                 qtdeTentativas += 1
@@ -839,7 +839,7 @@ Public MustInherit Class TEFDiscadoCommunicator
     Private Function VerificarSemOperacaoPendentes() As Boolean
         '' verificar existencia de transação pendente
         If IO.File.Exists(Me.Configuracao.DiretorioRetorno & "\intpos.tmp") Then
-            Rename(Me.Configuracao.DiretorioRequisicao & "\intpos.tmp", Me.Configuracao.NomeCompletoArquivoPadraoRetorno)
+            Rename(Me.Configuracao.DiretorioRetorno & "\intpos.tmp", Me.Configuracao.NomeCompletoArquivoPadraoRetorno)
         End If
         '' validar existencia de arquivo de retorno ( para cancelamento )
         If IO.File.Exists(Me.Configuracao.NomeCompletoArquivoPadraoRetorno) Then
