@@ -31,7 +31,7 @@ Namespace ClassesMisterChefNet
 					Case 4 : Return MsgBox(Prompt, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Titulo).ToString
 					Case 5 : Return MsgBox(Prompt, MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, Titulo).ToString
 					Case 6 : Return MsgBox(Prompt, MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question, Titulo).ToString
-					Case 7 : Return MsgBox(Prompt, MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, Titulo).ToString
+					Case 7 : Return MsgBox(Prompt, MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical, Titulo).ToString
 					Case 8 : Return MsgBox(Prompt, MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, Titulo).ToString
 					Case 9 : Return MsgBox(Prompt, MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton3, Titulo).ToString
 				End Select
@@ -98,15 +98,16 @@ Namespace ClassesMisterChefNet
         End Sub
 
         ''' <summary>
-        ''' There is no Return, so this yields the default False even on success. Callers can only
+        ''' Returns True once the file is added. Callers can only
         ''' detect failure through an exception.
         ''' </summary>
         Public Shared Function AdicionaArquivo(ByVal zipPath As String, ByVal filePath As String) As Boolean
-            Using zip As ZipFile = ZipFile.Create(zipPath)
+            Using zip As ZipFile = If(IO.File.Exists(zipPath), New ZipFile(zipPath), ZipFile.Create(zipPath))
                 zip.BeginUpdate()
                 zip.Add(filePath)
                 zip.CommitUpdate()
             End Using
+            Return True
         End Function
 
         ''' <summary>
@@ -134,10 +135,13 @@ Namespace ClassesMisterChefNet
                 ' Controle defaults to Nothing. Without a control instance this throws, and the
                 ' Catch shows the error and returns False.
                 Controle.CreateZip(CaminhoZIP + NomeArquivoZip, "")
-                Controle.PreservePaths = 0
-                Controle.BasePath = ""
-                Controle.AddFile(Caminho + NomeArquivo, "")
-                Controle.Close()
+                Try
+                    Controle.PreservePaths = 0
+                    Controle.BasePath = ""
+                    Controle.AddFile(Caminho + NomeArquivo, "")
+                Finally
+                    Controle.Close()
+                End Try
 
                 Return True
 
@@ -292,8 +296,8 @@ Namespace ClassesMisterChefNet
             Try
                 'C H E C A   A   E X I S T E N C I A   D O   A R Q U I V O . Z I P 
                 If Not IO.File.Exists(Origem) Then
-                    ' This box appears even when mostrarErro is False.
-                    MsgBox($"Arquivo {Origem} nao foi encontrado !", MsgBoxStyle.Critical, ClassesSelleRioNet.Configuracoes.Config.paf_nome)
+                    ' This box appears only when mostrarErro is True.
+                    If mostrarErro Then MsgBox($"Arquivo {Origem} nao foi encontrado !", MsgBoxStyle.Critical, ClassesSelleRioNet.Configuracoes.Config.paf_nome)
                     Exit Function
                 End If
 
