@@ -32,11 +32,12 @@ Public Class claHappyHour
 
         Dim retListProdutos As New List(Of ProdutoHappyHour)
 
+        Dim CS As SqlConnection = Nothing
         Try
 
             Dim CMD As New SqlCommand()
             Dim SD As SqlDataReader
-            Dim CS As New SqlConnection(Config.ConexaoDados)
+            CS = New SqlConnection(Config.ConexaoDados)
             CMD.Connection = CS
             CMD.CommandType = CommandType.StoredProcedure
             CMD.CommandText = "ProdutoHappyHour_SelectALL"
@@ -88,6 +89,7 @@ Public Class claHappyHour
         Catch ex As Exception
             ClasseFuncoesGerais.KeyBloqueado()
             ComCLS.cErro.GravaLogErro(ex, , "Erro Ao carregar a lista de produtoHappyHour - Motivo: " & ex.Message & " - Tempo:" & DateTime.Now.Subtract(DateTime.Now).ToString() & ";ERRO")
+            If CS IsNot Nothing Then CS.Close()
             Return retListProdutos
         End Try
 
@@ -100,10 +102,11 @@ Public Class claHappyHour
     ''' </summary>
     Public Shared Function InsereItensHappyHour(ByRef listaProdutos As List(Of ProdutoHappyHour), ByRef contadorUnico As Long, ByRef quantidade As Decimal, ByRef mesa As String) As Boolean
 
+        Dim cs As SqlConnection = Nothing
         Try
             Dim itemHappyHour As New ProdutoHappyHour
             Dim cmd As New SqlCommand()
-            Dim cs As New SqlConnection(Config.ConexaoDados)
+            cs = New SqlConnection(Config.ConexaoDados)
             Dim r As Integer
             cs.Open()
 
@@ -137,6 +140,7 @@ Public Class claHappyHour
         Catch ex As Exception
             ClasseFuncoesGerais.KeyBloqueado()
             ComCLS.cErro.GravaLogErro(ex, , "Erro Ao inserir ItensHappyHour - Motivo: " & ex.Message & " - Tempo:" & DateTime.Now.Subtract(DateTime.Now).ToString() & ";ERRO")
+            If cs IsNot Nothing Then cs.Close()
             Return False
         End Try
 
@@ -146,9 +150,10 @@ Public Class claHappyHour
     ''' One procedure both inserts and updates a rule. Failures are logged and give False.
     ''' </summary>
     Public Shared Function CadastraProdutoHappyHour(ByRef produto As ProdutoHappyHour) As Boolean
+        Dim cs As SqlConnection = Nothing
         Try
             Dim cmd As New SqlCommand
-            Dim cs As New SqlConnection(Config.ConexaoDados)
+            cs = New SqlConnection(Config.ConexaoDados)
             cmd.Connection = cs
             cmd.CommandType = CommandType.StoredProcedure
             cmd.CommandText = "ProdutoHappyHour_Insert_Update"
@@ -175,6 +180,7 @@ Public Class claHappyHour
             Return True
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, , "Erro Ao Persistir dados do Produto Happy Hour em Banco - Motivo: " & ex.Message & " - Tempo:" & DateTime.Now.Subtract(DateTime.Now).ToString() & ";ERRO")
+            If cs IsNot Nothing Then cs.Close()
             Return False
         End Try
     End Function
@@ -183,9 +189,10 @@ Public Class claHappyHour
     ''' Deletes the rule identified by parent product, happy-hour product and store.
     ''' </summary>
     Public Shared Function ExcluirProdutoHappyHour(ByRef produto As ProdutoHappyHour) As Boolean
+        Dim cs As SqlConnection = Nothing
         Try
             Dim cmd As New SqlCommand
-            Dim cs As New SqlConnection(Config.ConexaoDados)
+            cs = New SqlConnection(Config.ConexaoDados)
             cmd.Connection = cs
             cmd.CommandType = CommandType.StoredProcedure
             cmd.CommandText = "ProdutoHappyHour_Delete"
@@ -199,6 +206,7 @@ Public Class claHappyHour
             Return True
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, , "Erro Ao Excluir dados do Produto Happy Hour em Banco - Motivo: " & ex.Message & " - Tempo:" & DateTime.Now.Subtract(DateTime.Now).ToString() & ";ERRO")
+            If cs IsNot Nothing Then cs.Close()
             Return False
         End Try
     End Function
@@ -212,12 +220,13 @@ Public Class claHappyHour
         Dim retListaItensHappyHour As New List(Of ItensHappyHour)
         If String.IsNullOrEmpty(Mesa) Then Return retListaItensHappyHour
 
+        Dim CS As SqlConnection = Nothing
         Try
             ' Mesa is converted implicitly to Long here. A non-numeric value throws before the
             ' select runs and ends in the Catch with an empty list.
             ZerarQuantidadeItemHappyHour(Mesa)
 
-            Dim CS As New SqlConnection(Config.ConexaoDados)
+            CS = New SqlConnection(Config.ConexaoDados)
             Dim CMD As New SqlCommand
             Dim SD As SqlDataReader
 
@@ -259,6 +268,7 @@ Public Class claHappyHour
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, , "Tempo:" & DateTime.Now.Subtract(DateTime.Now).ToString() & ";ERRO")
+            If CS IsNot Nothing Then CS.Close()
             Return retListaItensHappyHour
         End Try
     End Function
@@ -295,9 +305,10 @@ Public Class claHappyHour
                                                 ByVal ContadorUnicoPai As Integer, _
                                                 ByVal ContadorUnicoFilho As Integer, _
                                                 ByVal Mesa As Integer) As Boolean
+        Dim CS As SqlConnection = Nothing
         Try
 
-            Dim CS As New SqlConnection(Config.ConexaoDados)
+            CS = New SqlConnection(Config.ConexaoDados)
             Dim CMD As New SqlCommand
 
             CMD.CommandType = CommandType.StoredProcedure
@@ -319,6 +330,7 @@ Public Class claHappyHour
         Catch ex As Exception
             ClasseFuncoesGerais.KeyBloqueado()
             ComCLS.cErro.GravaLogErro(ex, , "Tempo:" & DateTime.Now.Subtract(DateTime.Now).ToString() & ";ERRO")
+            If CS IsNot Nothing Then CS.Close()
             Return False
         End Try
 
@@ -363,9 +375,9 @@ Public Class claHappyHour
                     ByRef codProdutoFilho As Double, _
                     ByRef codLoja As Integer) As Integer
 
+        Dim cs As SqlConnection = Nothing
         Try
             Dim cmd As New SqlCommand()
-            Dim cs As SqlConnection
             Dim qdt As Integer = 0
 
             cs = New SqlConnection(Config.ConexaoDados)
@@ -388,6 +400,7 @@ Public Class claHappyHour
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, , "Erro Ao Verificar Quantidade De Produtos Existentes - Motivo: " & ex.Message & " - Tempo:" & DateTime.Now.Subtract(DateTime.Now).ToString() & ";ERRO")
+            If cs IsNot Nothing Then cs.Close()
             Return 0
         End Try
     End Function
@@ -420,8 +433,9 @@ Public Class claHappyHour
     ''' this on every load.
     ''' </summary>
     Public Shared Function ZerarQuantidadeItemHappyHour(ByVal Mesa As Long) As Boolean
+        Dim CS As SqlConnection = Nothing
         Try
-            Dim CS As New SqlConnection(Config.ConexaoDados)
+            CS = New SqlConnection(Config.ConexaoDados)
             Dim CMD As New SqlCommand
 
             CMD.CommandType = CommandType.StoredProcedure
@@ -435,6 +449,7 @@ Public Class claHappyHour
             Return True
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, , "Tempo:" & DateTime.Now.Subtract(DateTime.Now).ToString() & ";ERRO")
+            If CS IsNot Nothing Then CS.Close()
             Return False
         End Try
     End Function
