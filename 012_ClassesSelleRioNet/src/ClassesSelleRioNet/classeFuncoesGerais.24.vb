@@ -398,6 +398,8 @@ sair:
         ByVal CodigoOrigem As String, ByVal LojaDestino As String, ByVal CodigoDestino As String, _
         ByVal TemWEB As Boolean, ByVal Operador As String) As Boolean
         Dim arr As Boolean = False
+        Dim conn As SqlConnection = Nothing
+        Dim dr As SqlDataReader = Nothing
         Try
             ' The destination composition is deleted before the origin is read, so copying a
             ' product onto itself in the same store leaves it empty. A failed insert later leaves
@@ -412,11 +414,11 @@ sair:
             ' Without WEB the origin rows are streamed over a direct connection. Otherwise they
             ' are loaded through RetornaDataSet. Both paths insert the same fields.
             If TemWEB = False Then
-                Dim conn As New SqlConnection(StringConnR)
+                conn = New SqlConnection(StringConnR)
                 conn.Open()
                 Dim cmd1 As New SqlCommand("Execute Composicao_Select " & _
                     crtNumero(CodigoOrigem) & "," & crtNumero(OrigemLoja), conn)
-                Dim dr As SqlDataReader = cmd1.ExecuteReader
+                dr = cmd1.ExecuteReader
 
                 Do While dr.Read()
                     ' Now is evaluated per row, so copied rows can carry slightly different
@@ -460,6 +462,13 @@ sair:
 sair:
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If dr IsNot Nothing Then
+                dr.Close()
+            End If
+            If conn IsNot Nothing Then
+                conn.Close()
+            End If
         End Try
         Return arr
     End Function
@@ -542,8 +551,8 @@ sair:
                     reader("Nº Terminal").ToString, reader("Local Impressão").ToString, Loja, _
                     False, TemWEB, reader("Data Caixa"), True, False, EstoqueOnline, _
                     C_boolCampo(reader("Composição"), False), False, True) = False Then
-                    ' Every exit closes the reader and connection explicitly, since this method
-                    ' has no Finally block.
+                    ' Every exit closes the reader and connection explicitly, and the Finally
+                    ' block also closes them.
                     reader.Close()
                     connLocal.Close()
                     arr = False
@@ -574,6 +583,13 @@ sair:
                 MsgBox(ex.Message)
             Else
                 Throw ex
+            End If
+        Finally
+            If reader IsNot Nothing Then
+                reader.Close()
+            End If
+            If connLocal IsNot Nothing Then
+                connLocal.Close()
             End If
         End Try
         Return arr
@@ -639,6 +655,13 @@ sair:
             ' Errors are logged with a message and False is returned. The caller must check the
             ' result.
             cErro.GravaLogErro(ex, "classeFuncoesGerais", "", True)
+        Finally
+            If reader IsNot Nothing Then
+                reader.Close()
+            End If
+            If connServer IsNot Nothing Then
+                connServer.Close()
+            End If
         End Try
         Return arr
     End Function
