@@ -1040,6 +1040,11 @@ Public Class FRM_Cadastro_IPS_Gradual
 #End Region
 
     Public Sub AtualizarArquivoTCPIP()
+        ' In web mode the grid is never loaded here, so the existing file is kept as it is.
+        If Config.TemWEB Then Exit Sub
+        ' The full list is reloaded first, so a quick search filter does not limit the entries.
+        txtBuscaRapida.Text = ""
+        If ModoCarregamentoGrade() = False Then Exit Sub
         ' Numterm tells readers of the file how many numbered entries follow under Terminais,
         ' keyed 0 to Numterm - 1. It must equal the number of entries the loop writes, so both use
         ' GridView2.RowCount.
@@ -1048,8 +1053,7 @@ Public Class FRM_Cadastro_IPS_Gradual
         Dim IP As String
         Dim Terminal As String
         ' Entries come from the grid as it is shown now, in its current sort order (ascending by
-        ' Terminal unless the user re-sorted). If a quick search has filtered the grid, only the
-        ' matching rows are written, and Numterm counts only those.
+        ' Terminal unless the user re-sorted). The grid holds the full list reloaded above.
         For I = 0 To GridView2.RowCount - 1
             Terminal = GridView2.GetRowCellDisplayText(I, "Terminal")
             IP = GridView2.GetRowCellDisplayText(I, "IP")
