@@ -62,7 +62,7 @@ Public Class FRM_Cadastro_Setores_Venda
 
         Dim ch As Boolean
         'FOCO NULO NO NOME DO SETOR
-        If txtNomeSetor.Text.Length = 0 Then
+        If txtNomeSetor.Text.Trim().Length = 0 Then
             ErrorProvider1.SetError(txtNomeSetor, "Digite um nome para o setor!")
             txtNomeSetor.Focus()
             res = False
