@@ -8,6 +8,8 @@ Imports ClassesMisterChefNet.Configuracoes
 Partial Public Class FRM_Configuracoes_Comandas
     Inherits System.Windows.Forms.Form
 
+    Private FocoInicialDado As Boolean = False
+
     ' ************** SubRotinas e Funções ****************
 
     Private Function ConfiguracaoUpdateBD() As Boolean
@@ -240,6 +242,8 @@ Partial Public Class FRM_Configuracoes_Comandas
             ComandoPreencheIMP()
 
             LimpaeFoco(CbImpressoraSelecionada, False)
+
+            ConfiguracaoUpdateBD = True
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
@@ -277,7 +281,7 @@ Partial Public Class FRM_Configuracoes_Comandas
                 MsgBox("Não é possível configurar serial de outro computador !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 Exit Sub
             End If
-            If CbAuxiliarPorta.Text <> "" Then
+            If CbPadraoPorta.Text <> "" Then
                 Dim porta As String = CbPadraoPorta.Text
 
             End If
@@ -357,9 +361,12 @@ Partial Public Class FRM_Configuracoes_Comandas
     Private Sub FRM_Configuracoes_Comandas_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
 
-            ' Paint runs on every redraw, so focus goes back to cbSetor each time the form
-            ' repaints.
-            cbSetor.Focus()
+            ' Paint runs on every redraw, so focus is given to cbSetor only on the first
+            ' paint.
+            If Not FocoInicialDado Then
+                FocoInicialDado = True
+                cbSetor.Focus()
+            End If
 
         Catch ex As Exception
         End Try
