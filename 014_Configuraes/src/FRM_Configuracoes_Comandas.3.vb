@@ -243,6 +243,7 @@ Partial Public Class FRM_Configuracoes_Comandas
         Try
             ConfiguracaoUpdateBD()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
         End Try
     End Sub
     Private Sub bntMenuTesteGeral_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuTesteGeral.ItemClick
@@ -263,6 +264,7 @@ Partial Public Class FRM_Configuracoes_Comandas
                 MsgBox("Teste enviado para a impressora !", MsgBoxStyle.Information, "Comanda Facil")
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
         End Try
 
     End Sub
