@@ -28,7 +28,7 @@ Partial Public Class FRM_Configuracoes_Geral
         Me.txtCompras_Endereco_Email.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCompras_Endereco_Email.ForeColor = System.Drawing.Color.Navy
         Me.txtCompras_Endereco_Email.Formatacao = Controles.TextoNumerico.TipoFormatacao.NENHUM
-        Me.txtCompras_Endereco_Email.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.MAIUSCULA
+        Me.txtCompras_Endereco_Email.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.MINUSCULA
         Me.txtCompras_Endereco_Email.Location = New System.Drawing.Point(120, 154)
         Me.txtCompras_Endereco_Email.MaxLength = 100
         Me.txtCompras_Endereco_Email.MostrarMensagem = True
