@@ -123,6 +123,10 @@ Partial Public Class FRM_Configuracoes_Geral
                 Me.chkMultiLojas_Bloquear_Cadastro_Ruas_CEP.Visible = False
                 Me.PnGECF.Visible = False
 
+                'Notificação via e-mail
+                Me.pnlMultilojasNotificaoViaEmail.Visible = False
+                Me.pnlMultilojasNotificaoViaEmail.Enabled = False
+
                 'Catraca de acesso
                 Me.gboxIntegracaoCatracaAcesso.Enabled = False
 
