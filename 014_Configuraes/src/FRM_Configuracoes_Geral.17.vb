@@ -302,14 +302,14 @@ Partial Public Class FRM_Configuracoes_Geral
 
             peso = LeituraBalanca(cbPerifericos_Balanca_Serial.Text, cbPerifericos_Balanca_Bits_Segundo.Text, cbPerifericos_Balanca_Paridade.Text, cbPerifericos_Balanca_Protocolo.Text)
 
-            ' The weight is normalised to three decimals and one integer digit before display. For
+            ' The weight is normalised to three decimals, and a leading zero digit is dropped before display. For
             ' example "01,25" has a comma in its last three characters, so it becomes "01,250".
             ' Its comma is then at position 3, so the leading digit is dropped, giving "1,250".
             If IsNumeric(peso) And peso <> "" Then
                 If InStr(Microsoft.VisualBasic.Right(peso, 3), ",") <> 0 Then
                     peso = peso & "0"
                 End If
-                If InStr(peso, ",") = 3 Then
+                If InStr(peso, ",") = 3 And Microsoft.VisualBasic.Left(peso, 1) = "0" Then
                     peso = Microsoft.VisualBasic.Right(peso, Len(peso) - 1)
                 End If
                 MsgBox("Peso balança: Kg " & peso, MsgBoxStyle.Information, paf_nome)
