@@ -461,8 +461,9 @@ Partial Public Class FRM_Configuracoes_Geral
 
     Private Sub btnRelGerenciais_Click(sender As Object, e As EventArgs) Handles btnRelGerenciais.Click
         Try
-            Dim FRM As New FRM_Configuracoes_Rel_Gerencial
-            FRM.ShowDialog()
+            Using FRM As New FRM_Configuracoes_Rel_Gerencial
+                FRM.ShowDialog()
+            End Using
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", False)
         End Try
