@@ -367,10 +367,9 @@ Partial Public Class FRM_Configuracoes_Geral
                                    Util.Booleano.banco(chkTEF_HabilitarCieloPremia.Checked),
                                    Util.Booleano.banco(chkTEF_PermitirCréditoParcelado.Checked))
             If ClassesMisterChefNet.BancoDados.Util.DBUtil.QueryExecuteBD(redeConfig, strSql, False, True, False) Then
-                ' The clisitef.ini files are written only when the saved record has Id 1. A newly
-                ' added terminal is saved with Id 0 (cleared by LimparConfiguracaoTef), so saving
-                ' it leaves the ini files untouched.
-                If IdConfiguracaoTef = 1 Then
+                ' The clisitef.ini files are written only for the type at index 1, the one that
+                ' reads its pin pad data from them, whatever the Id of the saved record.
+                If cboTipoTef.SelectedIndex = 1 Then
                     Dim _serv01 As String = ""
                     If chkTEF_HabilitarCieloPremia.Checked = True Then
                         ' When the option is unchecked the key is written blank, which clears any
