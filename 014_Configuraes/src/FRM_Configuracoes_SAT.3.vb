@@ -290,7 +290,7 @@ Partial Public Class FRM_Configuracoes_SAT
     ''' Verifica se o IP esta no formato correto
     ''' </summary>
     Private Function ValidarMascara(ByVal ipValue As String) As Boolean
-        Dim ip As New System.Text.RegularExpressions.Regex("\b(?:(?:25[0-5]|2[0-4][0-9]|[01]?[0-9][0-9]?)\.){3}(?:25[0-5]|2[0-4][0-9]|[01]?[0-9][0-9]?)\b")
+        Dim ip As New System.Text.RegularExpressions.Regex("^(?:(?:25[0-5]|2[0-4][0-9]|[01]?[0-9][0-9]?)\.){3}(?:25[0-5]|2[0-4][0-9]|[01]?[0-9][0-9]?)$")
         Return ip.IsMatch(ipValue)
 
     End Function
@@ -452,6 +452,7 @@ Partial Public Class FRM_Configuracoes_SAT
                 'Codigo de Ativacao trocado com sucesso!
                 'VAMOS GRAVAR O CODIGO NO BANCO DE DADOS
 
+                txtCodigoAtivacao_AtivarSAT.Text = altCodigoAtivacao.NovoCodigo
                 Call gravarCodigoAtivacao()
 
             End If
