@@ -59,7 +59,7 @@ Partial Public Class FRM_Configuracoes_SAT
     ''' <summary>
     ''' Builds ConfiguracaoRede.xml from the first row returned by
     ''' ConfiguracoesSatRede_SelecionaXML. With no rows, Rows(0) throws. The error is logged and the
-    ''' file on disk is left as it was.
+    ''' file on disk is removed, so an older configuration is not sent.
     ''' </summary>
     Private Sub GerarXMLConfiguracaoRede()
         Try
@@ -69,8 +69,8 @@ Partial Public Class FRM_Configuracoes_SAT
             Dim dt As DataTable = ComCLS.GetDataTable(ClassesMisterChefNet.Configuracoes.Config.ConexaoDadosLocal, sql, True)
             Dim conteudo As New StringBuilder
 
-            ' Column values are inserted as-is, with no escaping. They must not contain XML markup
-            ' characters such as < or &.
+            ' Network name and password values are escaped. Other column values are inserted as-is
+            ' and must not contain XML markup characters such as < or &.
             conteudo.AppendLine("<?xml version=""1.0"" encoding=""UTF-8""?>")
             conteudo.AppendLine("<config>")
 
@@ -79,7 +79,7 @@ Partial Public Class FRM_Configuracoes_SAT
             conteudo.AppendFormat("    <tipoInter>{0}</tipoInter>", dt.Rows(0)("tipoInter").ToString).AppendLine()
 
             If Not String.IsNullOrEmpty(dt.Rows(0)("SSID").ToString) Then
-                conteudo.AppendFormat("    <SSID>{0}</SSID>", dt.Rows(0)("SSID").ToString).AppendLine()
+                conteudo.AppendFormat("    <SSID>{0}</SSID>", System.Security.SecurityElement.Escape(dt.Rows(0)("SSID").ToString)).AppendLine()
             End If
 
             ' A security value of "NONE" is treated as no security, and the seg element is left
@@ -90,7 +90,7 @@ Partial Public Class FRM_Configuracoes_SAT
             ' The stored codigo goes through CriptografaMisterChef with False before it is
             ' written. The element appears only when that result is non-empty.
             If Not String.IsNullOrEmpty(ComSEG.CriptografaMisterChef(Trim((dt.Rows(0)("codigo").ToString())), False)) Then
-                conteudo.AppendFormat("    <codigo>{0}</codigo>", ComSEG.CriptografaMisterChef(Trim((dt.Rows(0)("codigo").ToString())), False)).AppendLine()
+                conteudo.AppendFormat("    <codigo>{0}</codigo>", System.Security.SecurityElement.Escape(ComSEG.CriptografaMisterChef(Trim((dt.Rows(0)("codigo").ToString())), False))).AppendLine()
             End If
 
             conteudo.AppendFormat("    <tipoLan>{0}</tipoLan>", dt.Rows(0)("tipoLan").ToString).AppendLine()
@@ -123,15 +123,15 @@ Partial Public Class FRM_Configuracoes_SAT
                 conteudo.AppendFormat("    <proxy_ip>{0}</proxy_ip>", dt.Rows(0)("proxy_ip").ToString).AppendLine()
             End If
 
-            If Not String.IsNullOrEmpty(dt.Rows(0)("lanDNS2").ToString) Then
-                conteudo.AppendFormat("    <proxy_porta>{0}</proxy_porta>", dt.Rows(0)("lanDNS2").ToString).AppendLine()
+            If Not String.IsNullOrEmpty(dt.Rows(0)("proxy_porta").ToString) Then
+                conteudo.AppendFormat("    <proxy_porta>{0}</proxy_porta>", dt.Rows(0)("proxy_porta").ToString).AppendLine()
             End If
 
             If Not String.IsNullOrEmpty(dt.Rows(0)("proxy_user").ToString) Then _
                     conteudo.AppendFormat("    <proxy_user>{0}</proxy_user>", dt.Rows(0)("proxy_user").ToString).AppendLine()
 
             If Not String.IsNullOrEmpty(ComSEG.CriptografaMisterChef(Trim(dt.Rows(0)("proxy_senha").ToString), False)) Then
-                conteudo.AppendFormat("    <proxy_senha>{0}</proxy_senha>", ComSEG.CriptografaMisterChef(Trim(dt.Rows(0)("proxy_senha").ToString), False)).AppendLine()
+                conteudo.AppendFormat("    <proxy_senha>{0}</proxy_senha>", System.Security.SecurityElement.Escape(ComSEG.CriptografaMisterChef(Trim(dt.Rows(0)("proxy_senha").ToString), False))).AppendLine()
             End If
 
             conteudo.AppendLine("</config>")
@@ -141,6 +141,7 @@ Partial Public Class FRM_Configuracoes_SAT
             IO.File.WriteAllText("C:\Ms\Misterchefnet\SAT\ConfiguracaoRede.xml", conteudo.ToString)
         Catch ex As Exception
             Modulo.cErro.GravaLogErro(ex, Me, "", True)
+            If IO.File.Exists("C:\Ms\Misterchefnet\SAT\ConfiguracaoRede.xml") Then IO.File.Delete("C:\Ms\Misterchefnet\SAT\ConfiguracaoRede.xml")
         End Try
     End Sub
     ''' <summary>
@@ -213,10 +214,14 @@ Partial Public Class FRM_Configuracoes_SAT
         If open.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             Dim x As Image
-            ' Image.FromFile keeps the source file locked while the image is in use by the picture
-            ' box.
-            x = Image.FromFile(open.FileName)
+            ' The image is copied into memory, so the source file is not kept locked by the
+            ' picture box.
+            Using origem As Image = Image.FromFile(open.FileName)
+                x = New Bitmap(origem)
+            End Using
+            Dim anterior As Image = pbLogomarca.Image
             pbLogomarca.Image = x
+            If anterior IsNot Nothing Then anterior.Dispose()
             pathLogo = "C:\Ms\Misterchefnet\SAT\Logotipo\" & open.SafeFileName
 
             ' Creates the Logotipo folder on first use, so the copy does not fail on a missing
@@ -225,7 +230,9 @@ Partial Public Class FRM_Configuracoes_SAT
                 System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(pathLogo))
             End If
 
-            System.IO.File.Copy(open.FileName, pathLogo, True)
+            If Not String.Equals(System.IO.Path.GetFullPath(open.FileName), pathLogo, StringComparison.OrdinalIgnoreCase) Then
+                System.IO.File.Copy(open.FileName, pathLogo, True)
+            End If
 
         End If
     End Sub
