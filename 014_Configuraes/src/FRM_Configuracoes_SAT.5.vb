@@ -17,16 +17,18 @@ Partial Public Class FRM_Configuracoes_SAT
             ' digits reach the service, e.g. "12.345.678/0001-90" becomes "12345678000190".
             Dim cnpj As String = (ClassesSelleRioNet.Configuracoes.Config.ConfiguracoesSat.CnpjEmpresaDesenvolvedora & ClassesSelleRioNet.Configuracoes.Config.ConfiguracoesSat.EmitenteCNPJ).Replace("/", "").Replace("-", "").Replace(".", "")
 
-            ' The config value and the screen are set before the database write. If the update
-            ' fails, both keep the new signature while the database still holds the old one.
-            ClassesSelleRioNet.Configuracoes.Config.ConfiguracoesSat.AssinaturaDigitalCnpj = UsarSite.RetornaHashAssinatura(cnpj)
-            txtAssinaturaDigitalCNPJs.Text = ClassesSelleRioNet.Configuracoes.Config.ConfiguracoesSat.AssinaturaDigitalCnpj
+            ' The config value and the screen are set only after the database write. If the update
+            ' fails, both keep the signature that the database still holds.
+            Dim assinatura As String = UsarSite.RetornaHashAssinatura(cnpj)
 
             Dim SQL As String
             SQL = String.Format("UPDATE [ConfiguracoesSat] SET " &
-                                "[AssinaturaDigitalCNPJ] = {0}", Util.Texto.banco(ClassesSelleRioNet.Configuracoes.Config.ConfiguracoesSat.AssinaturaDigitalCnpj, 3, False))
+                                "[AssinaturaDigitalCNPJ] = {0}", Util.Texto.banco(assinatura, 3, False))
 
-            ClassesSelleRioNet.BancoDados.Util.DBUtil.QueryExecuteBD(ClassesSelleRioNet.Configuracoes.Config.ConexaoDadosLocal, SQL, ClassesSelleRioNet.Configuracoes.Config.TemWEB, True, False)
+            If ClassesSelleRioNet.BancoDados.Util.DBUtil.QueryExecuteBD(ClassesSelleRioNet.Configuracoes.Config.ConexaoDadosLocal, SQL, ClassesSelleRioNet.Configuracoes.Config.TemWEB, True, False) Then
+                ClassesSelleRioNet.Configuracoes.Config.ConfiguracoesSat.AssinaturaDigitalCnpj = assinatura
+                txtAssinaturaDigitalCNPJs.Text = assinatura
+            End If
         Catch ex As Exception
             ' Any failure from the service or the update ends here. It is shown and logged, not
             ' rethrown.
