@@ -76,7 +76,9 @@ Partial Public Class FRM_Configuracoes_Terminais
         ' A missing file clears the picture instead of throwing. Image.FromFile keeps the file
         ' open until the image is disposed.
         If IO.File.Exists(arquivo) Then
+            Dim anterior As Image = img.Image
             img.Image = Image.FromFile(arquivo)
+            If anterior IsNot Nothing Then anterior.Dispose()
         Else
             img.Image = Nothing
         End If
@@ -137,7 +139,8 @@ Partial Public Class FRM_Configuracoes_Terminais
                 Botao.Tag = produtoCodigo
             End If
         Catch ex As Exception
-
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Sub
     Private Sub CarregaAtalhosTxt()
@@ -428,6 +431,8 @@ Partial Public Class FRM_Configuracoes_Terminais
             End If
 
         Catch ex As Exception
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
