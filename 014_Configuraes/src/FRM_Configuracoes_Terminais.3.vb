@@ -195,6 +195,8 @@ Partial Public Class FRM_Configuracoes_Terminais
             Controle.ValueMember = ChaveGeralValor
             PreencheComboBox = True
         Catch ex As Exception
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Function
 
@@ -236,7 +238,7 @@ Partial Public Class FRM_Configuracoes_Terminais
 
             SqlComm.Parameters.Add("@Codigo", SqlDbType.VarChar, 255).Value = Impressora
 
-            SqlComm.Parameters.Add("@Foto", SqlDbType.Binary, arquivoFoto.Length).Value = dadosBinariosFoto
+            SqlComm.Parameters.Add("@Foto", SqlDbType.Binary, dadosBinariosFoto.Length).Value = dadosBinariosFoto
 
             SqlComm.Connection.Open()
             SqlComm.ExecuteNonQuery()
