@@ -552,6 +552,8 @@ Partial Public Class FRM_Configuracoes_Terminais
 
                     IO.File.Copy("c:\ms\misterchefnet\Uteis\Terminais\TCP\485IP.INI", ClasseFuncoesGerais.ConfigDiretorioSistemaWindows & "485IP.INI")
 
+                    Call ComCLS.WriteFileINI("Config", "Porta", txtEnderecoParalela.Text, ClasseFuncoesGerais.ConfigDiretorioSistemaWindows & "485IP.INI")
+
                 Catch ex As Exception
                     MsgBox("Não foi possível copiar a dll TCP. Verifique se o programa de terminais esta aberto, feche-o e tente novamente !", MsgBoxStyle.Critical, "Terminal")
                     Exit Function
