@@ -43,7 +43,7 @@ Partial Public Class FRM_Configuracoes_Terminais
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
     End Sub
 
@@ -60,7 +60,7 @@ Partial Public Class FRM_Configuracoes_Terminais
                 If cancela Then
                     Dim qtd As String = ComCLS.RespostaInputBox
                     ' The message shown depends only on TesteImpressora's return value. An
-                    ' exception is swallowed by the empty Catch, so no message appears.
+                    ' exception is shown by the Catch with its own message.
                     If ComCLS.TesteImpressora(qtd, CbImpressoraSelecionada.Text, ConfigIniPadrao, cbTerminal.Text, CbPadraoImpressora.Text) Then
                         MsgBox("Teste enviado para a impressora !", MsgBoxStyle.Information, "Mistrer Chef.net")
                     Else
@@ -69,6 +69,7 @@ Partial Public Class FRM_Configuracoes_Terminais
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
 
     End Sub
@@ -103,7 +104,7 @@ Partial Public Class FRM_Configuracoes_Terminais
                             Case "D"c
                                 CarregaAtalhoTxt(Me.btnD)
                             Case "E"c
-                                CarregaAtalhoTxt(Me.btnD)
+                                CarregaAtalhoTxt(Me.btnE)
                             Case "H"c
                                 CarregaAtalhoTxt(Me.btnH)
                             Case "I"c
@@ -178,7 +179,7 @@ Partial Public Class FRM_Configuracoes_Terminais
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
     End Sub
 
