@@ -404,6 +404,7 @@ Public Class Frm_Envia_Caixas
                     End If
                 End While
 
+                Tentativas = 0
                 While True
 
                     If Config_Caixa_Subdiretorio_FTP <> "" Then
@@ -523,11 +524,11 @@ Public Class Frm_Envia_Caixas
 
                                     Tentativas = 0
 
+                                    Exit While
+
                                 Else
 
                                     Tentativas += 1
-
-                                    Exit While
 
                                 End If
 
@@ -1200,11 +1201,11 @@ Public Class Frm_Envia_Caixas
                                 End If
 
 
-                                If File.Exists("C:\Ms\SelleRioNet\Dados\XML\Enviados\" & Mid(ArquivoXML, 30, 26)) Then
-                                    File.Delete("C:\Ms\SelleRioNet\Dados\XML\Enviados\" & Mid(ArquivoXML, 30, 26))
+                                If File.Exists("C:\Ms\SelleRioNet\Dados\XML\Enviados\" & Mid(ArquivoXML, 29, 26)) Then
+                                    File.Delete("C:\Ms\SelleRioNet\Dados\XML\Enviados\" & Mid(ArquivoXML, 29, 26))
                                 End If
                                 If File.Exists(ArquivoXML) Then
-                                    File.Copy(ArquivoXML, "C:\Ms\SelleRioNet\Dados\XML\Enviados\" & Mid(ArquivoXML, 30, 26))
+                                    File.Copy(ArquivoXML, "C:\Ms\SelleRioNet\Dados\XML\Enviados\" & Mid(ArquivoXML, 29, 26))
                                 End If
 
                                 If X = 0 Then
@@ -1307,7 +1308,7 @@ Public Class Frm_Envia_Caixas
 
                     Case DayOfWeek.Sunday
 
-                        DataEnvio = Now
+                        DataEnvio = DateAdd(DateInterval.Day, CDbl(DataEnvio), Now)
 
                     Case DayOfWeek.Monday
 
@@ -1714,14 +1715,14 @@ Public Class Frm_Envia_Caixas
 
                                 End Try
 
-                                If File.Exists("C:\Ms\SelleRioNet\Dados\XML\Enviados\" & Mid(ArquivoXML, 30, 27)) Then
+                                If File.Exists("C:\Ms\SelleRioNet\Dados\XML\Enviados\" & Mid(ArquivoXML, 29, 27)) Then
 
-                                    File.Delete("C:\Ms\SelleRioNet\Dados\XML\Enviados\" & Mid(ArquivoXML, 30, 27))
+                                    File.Delete("C:\Ms\SelleRioNet\Dados\XML\Enviados\" & Mid(ArquivoXML, 29, 27))
 
                                 End If
                                 If File.Exists(ArquivoXML) Then
 
-                                    File.Copy(ArquivoXML, "C:\Ms\SelleRioNet\Dados\XML\Enviados\" & Mid(ArquivoXML, 30, 27))
+                                    File.Copy(ArquivoXML, "C:\Ms\SelleRioNet\Dados\XML\Enviados\" & Mid(ArquivoXML, 29, 27))
 
                                 End If
                                 If File.Exists(ArquivoXML) Then
