@@ -137,7 +137,7 @@ Partial Public Class FRM_Atendimento_Suporte_Detalhe
                     MontaMsgBoxLocal("Erro ao procurar email da pessoa atendida !", 2, "Master.net")
                     Exit Function
                 End If
-                EmailPessoaAtendida = False
+                EmailPessoaAtendida = True
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
