@@ -210,7 +210,7 @@ Public Class FRM_Atendimento_Suporte_Soluciona
                 Exit Function
             End If
             ' arzSolucao turns True only after the solution record is saved. Every exit after this
-            ' point leaves the ticket solved with the form still open.
+            ' point leaves the ticket solved.
             If AtendimentoSuporteSolucao(txtSolucao.Text, cbQuemResolveu.Text, txtVersao.Text, cbTipoSolucao.Text, chkAbandonado.Checked, txtRelease.Text, txtCodigoAtendimento.Text, True) Then
                 arzSolucao = True
             Else
@@ -244,11 +244,11 @@ tentaavalia:
                     If txtEmail.Text.Trim = "" Then
                         MontaMsgBoxLocal("Email para resposta em branco !", 2, "Master.net")
                         LimpaeFoco(txtEmail, False)
-                        Exit Function
+                        GoTo fimsolucao
                     End If
                     If ComCLS.ValidaEMail(txtEmail.Text) = False Then
                         LimpaeFoco(txtEmail, False)
-                        Exit Function
+                        GoTo fimsolucao
                     End If
                     ' The operator's own address, looked up by logged code and company, becomes
                     ' both the sender and the dialog address. It is validated before use.
@@ -256,11 +256,11 @@ tentaavalia:
                         arzEmailPara = ComCLS.Retorno1
                     Else
                         SolucionaAtendimentoTELSAREX = False
-                        Exit Function
+                        GoTo fimsolucao
                     End If
                     If ComCLS.ValidaEMail(arzEmailPara) = False Then
                         MontaMsgBoxLocal("Email do operador logado invalido !", 2, "Master.net")
-                        Exit Function
+                        GoTo fimsolucao
                     End If
 tentaenvia:
                     If AbreTelaEnvioEmail(txtRevenda.Tag, arzEmailPara, "Res: Suporte Mister Chef nº " & txtCodigoAtendimento.Text, FormataTextoSolucao, "Suporte Mister Chef", True, True, True, True, UCase(txtSolucao.Text), Nothing) = True Then
@@ -276,6 +276,7 @@ tentaenvia:
             ElseIf Not ((EmpresaLogadoTELSAREX = 2101 Or EmpresaLogadoTELSAREX = 7696) And arzDireto = False) Then
                 EnviaEmailSolucaoSuporte("Suporte Mister Chef<suporte@empresa.example>", "SUPORTE@SOFTHOUSE.EXAMPLE", "Res: Suporte Mister Chef nº " & txtCodigoAtendimento.Text, FormataTextoSolucao, True)
             End If
+fimsolucao:
             CloseAllow = True
             Me.Close()
             SolucionaAtendimentoTELSAREX = True
