@@ -70,6 +70,7 @@ Partial Class FRM_Envio_Email
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Envio_Email))
         Me.GridControl1 = New DevExpress.XtraGrid.GridControl
         Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView
@@ -113,17 +114,17 @@ Partial Class FRM_Envio_Email
         Me.btnMenuDesmarcarFuncionario = New DevExpress.XtraBars.BarButtonItem
         Me.MenuLimpaTxt = New DevExpress.XtraBars.BarButtonItem
         Me.btnFim = New DevExpress.XtraBars.BarButtonItem
-        Me.bmrMenu = New DevExpress.XtraBars.BarManager
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
         Me.BarDockControl26 = New DevExpress.XtraBars.BarDockControl
         Me.BarDockControl27 = New DevExpress.XtraBars.BarDockControl
         Me.BarDockControl28 = New DevExpress.XtraBars.BarDockControl
         Me.BarDockControl30 = New DevExpress.XtraBars.BarDockControl
-        Me.imlMenu = New System.Windows.Forms.ImageList
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
         Me.PbMenuRelatórios_Comparativo_Vendas_Promo = New DevExpress.XtraBars.BarButtonItem
         Me.PbMenuRelatórios_Crescimento_Anual = New DevExpress.XtraBars.BarButtonItem
         Me.PbMenuRelatórios_Lucro_Promocional = New DevExpress.XtraBars.BarButtonItem
         Me.PbMenuRelatórios_Listagem_inventário = New DevExpress.XtraBars.BarButtonItem
-        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.RepositoryItemCheckEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
