@@ -313,7 +313,7 @@ Partial Public Class FRM_Envio_Email
                         Comercial = Nothing
                         Tecnico = Nothing
                     Else
-                        Return True
+                        Return False
                     End If
                 End If
             Next
