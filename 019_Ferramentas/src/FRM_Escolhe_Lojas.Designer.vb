@@ -29,6 +29,7 @@ Partial Class FRM_Escolhe_Lojas
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Escolhe_Lojas))
         Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl()
         Me.GridControlLojas = New DevExpress.XtraGrid.GridControl()
@@ -43,7 +44,7 @@ Partial Class FRM_Escolhe_Lojas
         Me.GridView6 = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.progressBarControl3 = New DevExpress.XtraEditors.ProgressBarControl()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.bmrMenu = New DevExpress.XtraBars.BarManager()
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
         Me.barMenu = New DevExpress.XtraBars.Bar()
         Me.cboOperacoes = New DevExpress.XtraBars.BarSubItem()
         Me.btnMenuContinuar = New DevExpress.XtraBars.BarButtonItem()
@@ -54,8 +55,8 @@ Partial Class FRM_Escolhe_Lojas
         Me.BarDockControl27 = New DevExpress.XtraBars.BarDockControl()
         Me.BarDockControl28 = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
-        Me.imlMenu = New System.Windows.Forms.ImageList()
-        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel()
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
         Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
         CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelControl1.SuspendLayout()
