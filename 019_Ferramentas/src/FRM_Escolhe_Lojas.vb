@@ -138,7 +138,8 @@ Public Class FRM_Escolhe_Lojas
 
             Retorno = True
         Catch ex As Exception
-
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
         Return Retorno
     End Function
