@@ -8,6 +8,7 @@ Public Class FRM_Password_TELSAREX
     Dim ProtocoloFRM As String
     Dim ArmazenaHoraInicio As String
     Dim ArmazenaHoraFinall As String
+    Dim TelaPintada As Boolean = False
     Public Sub New()
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -182,7 +183,10 @@ Public Class FRM_Password_TELSAREX
 
     Private Sub FrmLogin_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
-            LimpaTxtTela()
+            If Not TelaPintada Then
+                TelaPintada = True
+                LimpaTxtTela()
+            End If
 
         Catch ex As Exception
         End Try
