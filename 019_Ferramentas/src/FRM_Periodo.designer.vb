@@ -15,6 +15,7 @@ Partial Class FRM_Periodo
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Periodo))
         Me.txtData2 = New Controles.TextoNumerico()
         Me.txtData1 = New Controles.TextoNumerico()
@@ -23,8 +24,8 @@ Partial Class FRM_Periodo
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.lblInput = New System.Windows.Forms.Label()
-        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel()
-        Me.bmrMenu = New DevExpress.XtraBars.BarManager()
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
         Me.barMenu = New DevExpress.XtraBars.Bar()
         Me.cboMenuOperacoes = New DevExpress.XtraBars.BarSubItem()
         Me.btnMenuContinuar = New DevExpress.XtraBars.BarButtonItem()
@@ -34,7 +35,7 @@ Partial Class FRM_Periodo
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
-        Me.imlMenu = New System.Windows.Forms.ImageList()
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
         Me.lblRodaPe = New DevExpress.XtraEditors.LabelControl()
         CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelControl2.SuspendLayout()
