@@ -89,9 +89,12 @@ Public Class FRM_Periodo
             ' Both fields must be filled. If either is empty, nothing happens: no message is shown
             ' and the dialog stays open.
             If txtData1.Text <> "" And txtData2.Text <> "" Then
-                ' Equal dates are accepted. Text that CDate cannot parse raises an error, which
-                ' the empty Catch swallows, so the dialog just stays open.
-                If CDate(txtData1.Text) > CDate(txtData2.Text) Then
+                ' Equal dates are accepted. Text that is not a valid date shows a message and
+                ' the dialog stays open.
+                If Not IsDate(txtData1.Text) Or Not IsDate(txtData2.Text) Then
+                    Frm_FuncoesFerramentas.MontaMsgBoxLocal("Data inválida!", 2, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
+                    txtData1.Focus()
+                ElseIf CDate(txtData1.Text) > CDate(txtData2.Text) Then
                     Frm_FuncoesFerramentas.MontaMsgBoxLocal("Data inicial superior a final!", 2, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
                     txtData1.Focus()
                 Else
