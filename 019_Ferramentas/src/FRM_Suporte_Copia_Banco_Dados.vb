@@ -146,6 +146,9 @@ Public Class FRM_Suporte_Copia_Banco_Dados
 
             CancelaCopiaBD = False
             btCancelar.Visible = True
+            btnMenuCopiar.Enabled = False
+            btnMenuMarcarTodos.Enabled = False
+            btnMenuDesmarcarTodas.Enabled = False
             txtData1.Enabled = False
             txtData2.Enabled = False
 
@@ -235,7 +238,11 @@ Public Class FRM_Suporte_Copia_Banco_Dados
                     ' This clears any rows the template file already holds for this table, so the
                     ' insert does not duplicate them.
                     pQuery = " DELETE FROM [Suporte].dbo.[" & CheckedListBox1.CheckedItems(0) & "]"
-                    QueryExecuteBD(DestinationConnectionString, pQuery, False)
+                    Select Case CheckedListBox1.CheckedItems(0).ToString
+                        Case "IBGE Municipio", "IBGE UF", "Mega_b"
+                        Case Else
+                            QueryExecuteBD(DestinationConnectionString, pQuery, False)
+                    End Select
 
                     pQuery = ""
                     If bIdentityInsert = True Then
@@ -375,6 +382,9 @@ ProximaTabela:
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         Finally
             btCancelar.Visible = False
+            btnMenuCopiar.Enabled = True
+            btnMenuMarcarTodos.Enabled = True
+            btnMenuDesmarcarTodas.Enabled = True
             txtData1.Enabled = True
             txtData2.Enabled = True
             progressBarControl3.Visible = False
