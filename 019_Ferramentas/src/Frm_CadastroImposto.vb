@@ -66,7 +66,7 @@ Public Class Frm_CadastroImposto
     End Function
 
     Private Sub inserirImposto()
-        Dim cConexao As SqlConnection
+        Dim cConexao As SqlConnection = Nothing
         Dim sComando As String = String.Empty
         Dim adapter As SqlDataAdapter
         Dim dt As New DataTable
@@ -126,6 +126,10 @@ Public Class Frm_CadastroImposto
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
+        Finally
+            If cConexao IsNot Nothing Then
+                cConexao.Dispose()
+            End If
         End Try
     End Sub
 
