@@ -27,6 +27,7 @@ Public Class Frm_Configuracao_Modo_Contingencia_FiscalManager
     End Sub
 
     Private Sub alterarModoContingencia()
+        If cbModo.SelectedIndex < 0 Then Exit Sub
         Dim listaConfiguracao As New List(Of ConfiguracaoAmbienteNFCe)
         listaConfiguracao.Add(New ConfiguracaoAmbienteNFCe() With
                               {.Configuracao = "CONTINGENCIA_AUTOMATICA",
