@@ -231,6 +231,7 @@ Partial Public Class Frm_Ferramentas
             ' installation to finish or check its result.
             Dim oProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start("C:\Ms\MisterChefNet\sql2ksp3\MSDE\Setup", "SAPWD=SA_PASSWORD_PLACEHOLDER DISABLENETWORKPROTOCOLS=0 SECURITYMODE=SQL")
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Ferramentas.net")
         End Try
 
     End Sub
