@@ -21,6 +21,7 @@ Partial Public Class Frm_Ferramentas
             ProgramaHoraVeraoDARUMA(1)
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Ferramentas.net")
         End Try
 
     End Sub
@@ -35,6 +36,7 @@ Partial Public Class Frm_Ferramentas
             ProgramaHoraVeraoDARUMA(0)
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Ferramentas.net")
         End Try
 
     End Sub
@@ -46,6 +48,7 @@ Partial Public Class Frm_Ferramentas
             UsarECF.AlteraHoraVeraoECF("SWEDA MFD", Config.Config_Perifericos_PortaECF, True)
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Ferramentas.net")
         End Try
 
 
@@ -58,6 +61,7 @@ Partial Public Class Frm_Ferramentas
             ValidaZEmAutoLibera()
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Ferramentas.net")
         End Try
 
     End Sub
@@ -69,6 +73,7 @@ Partial Public Class Frm_Ferramentas
             UsarECF.AlteraHoraVeraoECF("EPSON", Config.Config_Perifericos_PortaECF, True)
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Ferramentas.net")
         End Try
 
 
@@ -81,6 +86,7 @@ Partial Public Class Frm_Ferramentas
             UsarECF.AlteraHoraVeraoECF("ELGIN LOGGER", Config.Config_Perifericos_PortaECF, True)
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Ferramentas.net")
         End Try
 
     End Sub
@@ -106,6 +112,7 @@ Partial Public Class Frm_Ferramentas
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Ferramentas.net")
         End Try
 
 
@@ -118,6 +125,7 @@ Partial Public Class Frm_Ferramentas
             ConfiguraLinhaECF("BEMATECH")
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Ferramentas.net")
         End Try
 
 
@@ -141,6 +149,7 @@ Partial Public Class Frm_Ferramentas
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Ferramentas.net")
         End Try
 
     End Sub
