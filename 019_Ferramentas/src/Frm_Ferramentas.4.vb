@@ -81,6 +81,8 @@ Partial Public Class Frm_Ferramentas
 
         Dim varCaminho_BD_Colibri As String
         Dim cont As String
+        Dim cnnSQL2Col As SqlClient.SqlConnection = Nothing
+        Dim CON_ColReg As SqlClient.SqlConnection = Nothing
         ImportaClientesColibriWin = False
         Try
             If MontaMsgBoxLocal("Importar os Clientes do Colibri Windows?", 4, "Ferramentas.net") = MsgBoxResult.No Then Exit Function
@@ -96,11 +98,9 @@ Partial Public Class Frm_Ferramentas
             ' Pooling is off, so closing each connection ends its server session. An idle pooled
             ' session would keep the database in use and block the detach at the end.
             Dim Con_colibri As String = "data source=" & nomeBD_Colibri & ";database=Colibri; UID=" & usuarioBD_Colibri & "; pwd=" & senhaBD_Colibri & ";Pooling = false;"
-            Dim cnnSQL2Col As SqlClient.SqlConnection
             Dim cmdSQL2Col As SqlClient.SqlCommand
             Dim drSQL2Col As SqlClient.SqlDataReader
             Dim CMD_ColReg As SqlClient.SqlCommand
-            Dim CON_ColReg As SqlClient.SqlConnection
 
 
             varCaminho_BD_Colibri = ProcuraArquivo("Colibri", "C:\Ms\SelleRioNet\Dados\Colibri", "Banco de Dados SQL (*.mdf)|*.mdf")
@@ -241,6 +241,8 @@ Partial Public Class Frm_Ferramentas
                     ' remain, and the table was already emptied.
                     If ComCLS.ProcuraCampoBD("NM_TIPOCLIENTE", "", Con_colibri, "SELECT NM_TIPOCLIENTE FROM TIPOCLIENTE WHERE TIPOCLIENTE_ID  = " & Converters.crtNumero(drSQL2Col.Item("TIPOCLIENTE_ID")) & " AND LOJA_ID = " & Converters.crtNumero(drSQL2Col.Item("LOJA_ID")), False) = False Then
                         MontaMsgBoxLocal("Erro ao selecionar o Grupo do Produto!", 3, "Ferramentas.net")
+                        drSQL2Col.Close()
+                        FechaBancoColibri(cnnSQL2Col)
                         Exit Function
                     End If
 
@@ -333,8 +335,9 @@ Partial Public Class Frm_Ferramentas
                     End If
 
                     If Not DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, ST, False, True) Then
-
-                        Return True
+                        drSQL2Col.Close()
+                        FechaBancoColibri(cnnSQL2Col)
+                        Return False
                     End If
                     ' cont counts only rows whose insert call succeeded.
                     cont = cont + 1
@@ -384,6 +387,8 @@ Partial Public Class Frm_Ferramentas
                 strsql1 = strsql1 & "," & "null"
 
                 If Not DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, strsql1, False, True) Then
+                    RD_ColReg.Close()
+                    FechaBancoColibri(CON_ColReg)
                     Return False
                 End If
 
@@ -409,6 +414,8 @@ Partial Public Class Frm_Ferramentas
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            If CON_ColReg IsNot Nothing Then CON_ColReg.Close()
+            FechaBancoColibri(cnnSQL2Col)
         Finally
             ' Runs on every exit, including the early ones before the wait button was shown, so
             ' the button text and cursor are always restored.
@@ -481,10 +488,14 @@ Partial Public Class Frm_Ferramentas
                     ST = ST & C_Texto(CStr(drSQL2Col.Item("UNID_VENDA")).Trim)
 
                     ST = ST & "," & C_Texto("COLIBRI_" & CStr(drSQL2Col.Item("UNID_VENDA")).Trim)
+                Else
+                    Continue Do
                 End If
 
                 If Not DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, ST, False, True) Then
-                    ImportaUnidadesColibriWin = True
+                    drSQL2Col.Close()
+                    FechaBancoColibri(cnnSQL2Col)
+                    ImportaUnidadesColibriWin = False
                     Exit Function
                 End If
 
@@ -506,7 +517,7 @@ Partial Public Class Frm_Ferramentas
 
             btnAguarde.Visible = False
             Application.DoEvents()
-            Me.Cursor = Cursors.WaitCursor
+            Me.Cursor = Cursors.Default
             MontaMsgBoxLocal(cont & " Unidade(s) importada(s) com sucesso!", 1, "Ferramentas.net")
 
             Return True
@@ -520,6 +531,12 @@ Partial Public Class Frm_Ferramentas
             Me.Cursor = Cursors.Default
         End Try
     End Function
+
+    Private Sub FechaBancoColibri(ByVal cnn As SqlClient.SqlConnection)
+        If cnn Is Nothing Then Exit Sub
+        cnn.Close()
+        DBUtil.DesatacharSQL2(nomeBD_Colibri, usuarioBD_Colibri, senhaBD_Colibri, "Colibri")
+    End Sub
 
 #End Region
 
