@@ -16,6 +16,7 @@ Partial Public Class Frm_Ferramentas
         ' The result stays False unless the end of the Try block is reached or an insert call
         ' returns False.
         ImportaProdutosColibriWin = False
+        Dim connB As SqlClient.SqlConnection = Nothing
         Try
             Dim CaminhoBD_Colibri As String
             Dim Comando As SqlClient.SqlCommand
@@ -86,7 +87,6 @@ Partial Public Class Frm_Ferramentas
 
 
             'montando o comando de exibição dos dados da tevela do colibri
-            Dim connB As SqlClient.SqlConnection
             connB = New SqlClient.SqlConnection(ConexaoBD_Colibri)
             ' Reads every MATERIAL row; the group and tax lookups are matched per row by its own
             ' LOJA_ID.
@@ -333,7 +333,7 @@ Partial Public Class Frm_Ferramentas
 
                     Sql2 = Sql2 & "," & C_boolCampo(False)
                     ' Only the first 20 characters of the description are sent for this field.
-                    Sql2 = Sql2 & "," & C_strCampo(Strings.Left(QryAux("NM_DESCRICAO"), 20), False)
+                    Sql2 = Sql2 & "," & C_strCampo(Strings.Left(QryAux("NM_DESCRICAO").ToString(), 20), False)
                     Sql2 = Sql2 & "," & C_numCampo(0, False)
                     Sql2 = Sql2 & ",NULL"
                     Sql2 = Sql2 & "," & C_dateCampo()
@@ -393,7 +393,7 @@ Partial Public Class Frm_Ferramentas
                     Sql2 = Sql2 & "," & C_numCampo(0, False) 'Stats_Requer_Peso_PDV = '0'
 
                     If DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, Sql2, False, True, False) = False Then
-                        ImportaProdutosColibriWin = True
+                        ImportaProdutosColibriWin = False
                         Exit Function
                     End If
 
@@ -428,6 +428,7 @@ Partial Public Class Frm_Ferramentas
         Finally
             ' Runs on every exit path, including the early Exit Function calls, and restores the
             ' label text that the loop overwrote.
+            If connB IsNot Nothing Then connB.Close()
             Me.btnAguarde.Visible = False
             Me.btnAguarde.Text = "Executando processo, aguarde..."
             Application.DoEvents()
