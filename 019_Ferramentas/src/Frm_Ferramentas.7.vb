@@ -334,6 +334,8 @@ Partial Public Class Frm_Ferramentas
 
             ProgramaHoraVeraoDARUMA = True
         Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         End Try
     End Function
 
