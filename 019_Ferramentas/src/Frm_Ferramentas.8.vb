@@ -76,15 +76,6 @@ Partial Public Class Frm_Ferramentas
                 End If
 
 
-                btnAguarde.Text = "Aguarde, limpando tabela de CEP..."
-                Application.DoEvents()
-                ' CEP is emptied before the source table and its columns are checked below, so a
-                ' file rejected by those checks leaves CEP empty.
-                If DBUtil.QueryExecuteBD(ConexaoDados, "DELETE FROM CEP", False, True, False) = False Then
-                    Retorno = False
-                    Exit Function
-                End If
-
                 btnAguarde.Text = "Aguarde, carregando dados do arquivo..."
                 Application.DoEvents()
 
@@ -116,6 +107,14 @@ Partial Public Class Frm_Ferramentas
                     Exit Function
                 End If
 
+                btnAguarde.Text = "Aguarde, limpando tabela de CEP..."
+                Application.DoEvents()
+                ' CEP is emptied only after the source table and its columns pass the checks above.
+                If DBUtil.QueryExecuteBD(ConexaoDados, "DELETE FROM CEP", False, True, False) = False Then
+                    Retorno = False
+                    Exit Function
+                End If
+
 
                 Dim SQL As String
 
@@ -133,6 +132,7 @@ Partial Public Class Frm_Ferramentas
                 Conexao_Importa.Open()
 
                 ' An empty CEP table in the file inserts nothing and still reports success.
+                Try
                 For i = 0 To DataSet_Importa.Tables(0).Rows.Count - 1
 
                     Try
@@ -204,14 +204,17 @@ Partial Public Class Frm_Ferramentas
                     SQL += vbTab & " 0)"
 
 
-                    Dim CMD_Importa As New SqlCommand(SQL, Conexao_Importa)
-                    CMD_Importa.ExecuteNonQuery()
+                    Using CMD_Importa As New SqlCommand(SQL, Conexao_Importa)
+                        CMD_Importa.ExecuteNonQuery()
+                    End Using
 
                 Next
 
+                Finally
                 Try
                     Conexao_Importa.Close()
                 Catch ex As Exception
+                End Try
                 End Try
 
                 btnAguarde.Visible = False
@@ -323,9 +326,13 @@ Partial Public Class Frm_Ferramentas
 
             Dim Command_Cliente As New System.Data.OleDb.OleDbCommand("Select * from BRClient.DBF ", Conexao_Cliente)
 
+            Dim leader As OleDbDataReader = Nothing
+
+            Try
+
             Conexao_Cliente.Open()
 
-            Dim leader As OleDbDataReader = Command_Cliente.ExecuteReader()
+            leader = Command_Cliente.ExecuteReader()
 
             While leader.Read()
 
@@ -495,7 +502,10 @@ Partial Public Class Frm_Ferramentas
 
             End While
 
-            Conexao_Cliente.Close()
+            Finally
+                If leader IsNot Nothing Then leader.Close()
+                Conexao_Cliente.Close()
+            End Try
 
             ' Runs after the reader is closed and marks every customer as not new.
             If DBUtil.QueryExecuteBD(ConexaoDadosLocal, "UPDATE [Clientes] SET [Novo] = 0", False, True, False) = False Then
