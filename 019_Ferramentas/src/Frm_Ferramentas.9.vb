@@ -208,6 +208,9 @@ Partial Public Class Frm_Ferramentas
 
         CopiaProdutoMDB = False
 
+        Dim cn As SqlClient.SqlConnection = Nothing
+        Dim cn2 As SqlClient.SqlConnection = Nothing
+
         Try
 
             ' CDbl drops leading zeros, e.g. "0012" shows as 12. A non-numeric Loja throws and the
@@ -227,14 +230,14 @@ Partial Public Class Frm_Ferramentas
             Campos = ComCLS.PreparaCamposInsert(Config.ConexaoDadosLocal, "Estoque", False, False)
 
             'preciso ler estoque da loja para for each e fazer insert no mdb
-            Dim cn As SqlClient.SqlConnection = New SqlClient.SqlConnection(Config.ConexaoDados)
+            cn = New SqlClient.SqlConnection(Config.ConexaoDados)
             cn.Open()
 
             Dim cmdaux As New SqlCommand("SELECT * FROM [Estoque] WHERE Loja = " & Loja & " ORDER BY [Código Produto]", cn)
             Dim drAux As SqlDataReader
             drAux = cmdaux.ExecuteReader()
 
-            Dim cn2 As SqlClient.SqlConnection = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            cn2 = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             cn2.Open()
 
             Dim ds As New DataSet
@@ -313,6 +316,11 @@ Partial Public Class Frm_Ferramentas
 
             MsgBox(ex.Message)
 
+        Finally
+
+            If cn IsNot Nothing Then cn.Close()
+            If cn2 IsNot Nothing Then cn2.Close()
+
         End Try
 
     End Function
@@ -324,6 +332,9 @@ Partial Public Class Frm_Ferramentas
 
 
         CopiaComposicaoMDB = False
+
+        Dim cn As SqlClient.SqlConnection = Nothing
+        Dim cn2 As SqlClient.SqlConnection = Nothing
 
         Try
 
@@ -342,14 +353,14 @@ Partial Public Class Frm_Ferramentas
             Campos = ComCLS.PreparaCamposInsert(Config.ConexaoDadosLocal, "Composições", False, False)
 
             'preciso ler estoque da loja para for each e fazer insert no mdb
-            Dim cn As SqlClient.SqlConnection = New SqlClient.SqlConnection(Config.ConexaoDados)
+            cn = New SqlClient.SqlConnection(Config.ConexaoDados)
             cn.Open()
 
             Dim cmdaux As New SqlCommand("SELECT * FROM [Composições] WHERE Loja = " & Loja & " ORDER BY [Contador]", cn)
             Dim drAux As SqlDataReader
             drAux = cmdaux.ExecuteReader()
 
-            Dim cn2 As SqlClient.SqlConnection = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            cn2 = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             cn2.Open()
 
             Dim ds As New DataSet
@@ -420,6 +431,11 @@ Partial Public Class Frm_Ferramentas
 
             MsgBox(ex.Message)
 
+        Finally
+
+            If cn IsNot Nothing Then cn.Close()
+            If cn2 IsNot Nothing Then cn2.Close()
+
         End Try
 
     End Function
@@ -431,6 +447,9 @@ Partial Public Class Frm_Ferramentas
 
 
         CopiaSubgrupoMDB = False
+
+        Dim cn As SqlClient.SqlConnection = Nothing
+        Dim cn2 As SqlClient.SqlConnection = Nothing
 
         Try
 
@@ -449,14 +468,14 @@ Partial Public Class Frm_Ferramentas
             Campos = ComCLS.PreparaCamposInsert(Config.ConexaoDadosLocal, "Grupo Subgrupo", False, False)
 
             'preciso ler estoque da loja para for each e fazer insert no mdb
-            Dim cn As SqlClient.SqlConnection = New SqlClient.SqlConnection(Config.ConexaoDados)
+            cn = New SqlClient.SqlConnection(Config.ConexaoDados)
             cn.Open()
 
             Dim cmdaux As New SqlCommand("SELECT * FROM [Grupo Subgrupo] WHERE Loja = " & Loja & " ORDER BY [Código]", cn)
             Dim drAux As SqlDataReader
             drAux = cmdaux.ExecuteReader()
 
-            Dim cn2 As SqlClient.SqlConnection = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            cn2 = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             cn2.Open()
 
             Dim ds As New DataSet
@@ -526,6 +545,11 @@ Partial Public Class Frm_Ferramentas
         Catch ex As Exception
 
             MsgBox(ex.Message)
+
+        Finally
+
+            If cn IsNot Nothing Then cn.Close()
+            If cn2 IsNot Nothing Then cn2.Close()
 
         End Try
 
