@@ -548,6 +548,8 @@ Partial Public Class Frm_Ferramentas
 
             If Not ImportaPlanilha(strPlan) Then Exit Try
 
+            blnResult = True
+
 
         Catch ex As Exception
             MsgBox(ex.Message)
