@@ -103,8 +103,11 @@ Public Class Frm_Renomeia
             cmd.Parameters.AddWithValue("@server", txtNomeAtual.Text)
 
             cmd.Connection.Open()
-            cmd.ExecuteNonQuery()
-            cmd.Connection.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                cmd.Connection.Close()
+            End Try
 
             Dim cn1 As New System.Data.SqlClient.SqlConnection("data source=" & Config.ServidorDadosLocal & ";Database=master; UID=sa; pwd=<SA_PASSWORD>;")
             Dim cmd1 As New System.Data.SqlClient.SqlCommand("sp_addserver", cn1)
@@ -114,8 +117,11 @@ Public Class Frm_Renomeia
             cmd1.Parameters.AddWithValue("@local", "local")
 
             cmd1.Connection.Open()
-            cmd1.ExecuteNonQuery()
-            cmd1.Connection.Close()
+            Try
+                cmd1.ExecuteNonQuery()
+            Finally
+                cmd1.Connection.Close()
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -130,8 +136,12 @@ Public Class Frm_Renomeia
             Dim methodArgs As System.Management.ManagementBaseObject = mo.GetMethodParameters("Rename")
             methodArgs.Item("Name") = txtNomeNovo.Text
             Dim rtn As System.Management.ManagementBaseObject = mo.InvokeMethod("Rename", methodArgs, Nothing)
+            If Convert.ToInt64(rtn.Item("ReturnValue")) <> 0 Then
+                MsgBox("Não foi possível renomear o computador. Código: " & Convert.ToString(rtn.Item("ReturnValue")), MsgBoxStyle.Exclamation, Config.paf_nome)
+                Exit Function
+            End If
 
-        Catch ex As System.Management.ManagementException
+        Catch ex As Exception
             MessageBox.Show(ex.Message)
             Exit Function
         End Try
