@@ -10,7 +10,7 @@ Public Class GeradorJKS
     ''' </summary>
     Public Function ObterAliasPFX(pathPFX As String, passwordPFX As String) As String
         ' FileMode.Open throws if the file does not exist.
-        Using readerPFX As New FileStream(pathPFX, System.IO.FileMode.Open)
+        Using readerPFX As New FileStream(pathPFX, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             Dim storePKCS12 As New Org.BouncyCastle.Pkcs.Pkcs12Store(readerPFX, passwordPFX.ToCharArray())
             If storePKCS12 IsNot Nothing Then
                 Dim [alias] As String
@@ -31,7 +31,7 @@ Public Class GeradorJKS
         If String.IsNullOrWhiteSpace(jksConfiguracao.PathJava) Then
             Throw New Exception("Informe a pasta raiz do JAVA instalado na maquina.")
         End If
-        If String.IsNullOrWhiteSpace(jksConfiguracao.PasswordPFX) Then
+        If String.IsNullOrWhiteSpace(jksConfiguracao.PasswordJKS) Then
             Throw New Exception("Informe uma senha para o arquivo JKS.")
         End If
         If String.IsNullOrWhiteSpace(jksConfiguracao.Output) Then
@@ -62,7 +62,7 @@ Public Class GeradorJKS
 
     Public Function GerarJKS(jksConfiguracao As JKSConfiguracao) As Boolean
         validarGeracaoJKS(jksConfiguracao)
-        Dim process As New Process
+        Using process As New Process
         ' Standard output can only be redirected with UseShellExecute off.
         process.StartInfo.UseShellExecute = False
         process.StartInfo.RedirectStandardOutput = True
@@ -77,6 +77,7 @@ Public Class GeradorJKS
             Throw New Exception(retorno)
         End If
         Return True
+        End Using
     End Function
 
 End Class
