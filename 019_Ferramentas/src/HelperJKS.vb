@@ -52,7 +52,7 @@ Public Module HelperJKS
     ''' </summary>
     Public Function DefinirOutputNamePadraoJKS(pathPFX As String) As String
         If String.IsNullOrWhiteSpace(pathPFX) Then Return String.Empty
-        Dim pathJKS As String = pathPFX.Substring(0, pathPFX.LastIndexOf("."))
+        Dim pathJKS As String = Path.ChangeExtension(pathPFX, Nothing)
         pathJKS &= ".jks"
         If File.Exists(pathJKS) Then
             Dim result As DialogResult = MessageBox.Show("Já existe um arquivo JKS com o mesmo nome, deseja substituir?", "JKS Generator", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
