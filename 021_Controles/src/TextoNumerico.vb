@@ -1023,7 +1023,7 @@ Public Class TextoNumerico
                                 ' Only Data gets the 50-year check on text longer than 10
                                 ' characters; DataComChecagem accepts such text.
                                 If _Formatacao = TipoFormatacao.Data Then
-                                    If DateDiff(DateInterval.Year, Now, CDate(Me.Text)) > 50 Then
+                                    If Not IsDate(Me.Text) OrElse DateDiff(DateInterval.Year, Now, CDate(Me.Text)) > 50 Then
                                         If Not mostrarMensagem Then Exit Function
                                         Me.Text = ""
                                         MsgBox("Data inválida !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Data")
@@ -1134,7 +1134,7 @@ Public Class TextoNumerico
                 Me.BackColor = Color.LightSteelBlue
                 Me.ForeColor = Color.FromArgb(31, 62, 116)
         End Select
-
+        MyBase.OnGotFocus(e)
     End Sub
 
     ''' <summary>
@@ -1495,7 +1495,7 @@ Public Class TextoNumerico
                 End If
 
                 If _Formatacao = TipoFormatacao.DataComChecagem Then
-                    If Not Me.Text = "" Then
+                    If Not Me.Text = "" AndAlso IsDate(Me.Text) Then
                         ' A date more than seven days back asks for confirmation; answering No
                         ' clears the box.
                         If DateDiff(DateInterval.Day, Now, CDate(Me.Text)) < -7 Then
