@@ -38,8 +38,9 @@ Public Class frmPrincipal
             Call Me.frmOpen()
 
         Catch ex As Exception
-            ' The error is logged and the load continues, so the window still opens.
+            ' The error is logged and the window is closed instead of showing designer text.
             ComCls.cErro.GravaLogErro(ex, Me, "", True)
+            Call frmClose()
         Finally
         End Try
     End Sub
