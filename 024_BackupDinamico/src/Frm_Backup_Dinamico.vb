@@ -170,7 +170,7 @@ Public Class Frm_Backup_Dinamico
         Dim TotalTabelas As Integer = 10
         Dim Contador As Integer = 1
 
-        If DataSET_Backup.Tables(0).Rows.Count = 18 Then PreparaDataset()
+        If DataSET_Backup.Tables(0).Rows.Count >= 18 Then PreparaDataset()
 
         ' Contador ends at 14 after the fifteen tables, so the bar reaches 140. Maximum is 200,
         ' and a Value above Maximum throws, so adding tables needs a larger Maximum or
@@ -476,11 +476,12 @@ Public Class Frm_Backup_Dinamico
 
     Public Sub Finaliza()
         Dim Resp As String
+        Dim TimerAtivo As Boolean = Timer1.Enabled
 
         ' DefaultButton2 makes No the default, so pressing Enter does not close the program.
         Resp = MsgBox("Deseja encerrar o backup ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Backup Dinâmico")
         If Resp = vbNo Then
-            Timer1.Enabled = True
+            Timer1.Enabled = TimerAtivo
             Exit Sub
         End If
 
