@@ -458,7 +458,7 @@ Partial Class FrmPrincipal
         'ColHora
         '
         Me.ColHora.Caption = "Horário"
-        Me.ColHora.DisplayFormat.FormatString = "hh:mm:ss"
+        Me.ColHora.DisplayFormat.FormatString = "HH:mm:ss"
         Me.ColHora.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
         Me.ColHora.FieldName = "Horario"
         Me.ColHora.Name = "ColHora"
