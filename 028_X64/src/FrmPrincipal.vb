@@ -17,6 +17,7 @@ Friend Class FrmPrincipal
 
     Dim DataTABLE_Comandas As DataTable
     Dim ItemDataRow As DataRow
+    Dim mEncerrando As Boolean = False
 
 #End Region
 
@@ -539,6 +540,7 @@ Friend Class FrmPrincipal
                 Timer2.Enabled = True
             Else
                 Funcoesx64.EncerraTerminalx64()
+                mEncerrando = True
                 Me.Close()
             End If
 
@@ -551,7 +553,7 @@ Friend Class FrmPrincipal
         Try
             ' On Yes the timers stop before the terminals are shut down, so no tick reads them
             ' during shutdown; End then ends the process even if Application.Exit returns.
-            If MsgBox("Deseja encerrar o gerenciador de comandas X64 ?", MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo, "Gerenciador de Comandas X64") = vbNo Then
+            If Not mEncerrando AndAlso MsgBox("Deseja encerrar o gerenciador de comandas X64 ?", MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo, "Gerenciador de Comandas X64") = vbNo Then
                 e.Cancel = True
             Else
                 Timer1.Enabled = False
