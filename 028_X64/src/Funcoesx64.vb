@@ -178,6 +178,10 @@ Module Funcoesx64
         ' All sixteen positions from 3072 to 3087 are uploaded in one call, so each one must have
         ' been set above.
         returncode = radio_upload_entry(3072, 3087)
+        If returncode < 0 Then
+            MsgBox("Erro ao enviar os menus para os coletores", MsgBoxStyle.Critical, Config.paf_nome)
+            Exit Function
+        End If
 
         MsgBox("Menus enviados com sucesso !", MsgBoxStyle.Information, Config.paf_nome)
 
@@ -478,7 +482,7 @@ Module Funcoesx64
                 Retorno = ComCLS.ProcuraCampos1("Código Produto", Config.ConexaoDados, Sql, False)
 
 
-                If Retorno Then
+                If Retorno And TabelaInicial + Contador + 33 < 3072 Then
                     TextoPrato = crtTextoFixo(DataSet.Tables(0).Rows(Contador).Item(0), 12, 1) & Formata_Numero_Fixo(ComCLS.Retorno1, 4, 0)
                     ' A subgroup lands at TabelaInicial + index + 33, so the first one is at 972 +
                     ' 0 + 33 = 1005, or 2983 in the 2500-code layout. The text is a 12-character
