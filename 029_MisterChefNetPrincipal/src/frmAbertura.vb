@@ -11,6 +11,7 @@ Public Class frmAbertura
     Private ComCls As New ClasseFuncoesGerais
     Private UsarCPTO As New ClasseSegurancaInterna
     Private TrdParalela As System.Threading.Thread
+    Private TrdMD5 As System.Threading.Thread
     '@@@Proj0740
     '16-12-2014
 
@@ -20,6 +21,7 @@ Public Class frmAbertura
             ' loop in chkAceito_CheckedChanged watches that text.
             CheckForIllegalCrossThreadCalls = False
             TrdParalela = New Threading.Thread(AddressOf GeraMD5All)
+            TrdMD5 = TrdParalela
             TrdParalela.IsBackground = True
             TrdParalela.Start()
         Catch ex As Exception
@@ -100,10 +102,11 @@ Public Class frmAbertura
     Private Sub MisterChefNet_PDV()
         Try
             ' The fixed path is passed the "PDV" argument. If the launch fails, the error is
-            ' ignored.
+            ' logged and shown.
             Shell("C:\Ms\Misterchefnet\PDV\MisterChefNet.exe PDV", AppWinStyle.NormalFocus)
         Catch ex As Exception
-
+            ComCls.cErro.GravaLogErro(ex, Me, "", False)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -223,9 +226,9 @@ Public Class frmAbertura
         ' The PDV file is unlocked before IniciaSistema launches the sales terminal.
         File.destranca(App_Start.arquivoPDV)
         IniciaSistema()
-        ' Wait here until the MD5 thread writes its "Lista de arquivos e MD5" text. End would
+        ' Wait here until the MD5 thread writes its "Lista de arquivos e MD5" text or stops. End would
         ' otherwise stop the process before the fiscal files are written.
-        While InStr(lblPathMD5.Text, "Lista") = 0
+        While InStr(lblPathMD5.Text, "Lista") = 0 AndAlso TrdMD5 IsNot Nothing AndAlso TrdMD5.IsAlive
             Application.DoEvents()
         End While
         End
