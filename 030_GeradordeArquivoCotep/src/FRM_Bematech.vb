@@ -109,6 +109,7 @@ Public Class FRM_Bematech
             While DataGeradora <= DataFinal
                 If OpenECF.CotepeArquivoECF(Config.Config_Perifericos_Modelo_ECF, DataGeradora.ToShortDateString, Nothing) = True Then
                     DataGeradora = DateAdd(DateInterval.Day, 1, DataGeradora)
+                    Application.DoEvents()
                 Else
                     Call LimpaTxtTela(False)
                     ComCLS.MontaMsgBox("Erro ao gerar o arquivo Cotepe do dia " & DataGeradora, 3, "BEMATECH")
@@ -144,12 +145,14 @@ Sair:
         Dim ListaDir As DirectoryInfo
         Dim Arquivo As FileInfo
         Dim ExisteGrid As Boolean = False
+        Dim CaminhoIni As String
 
         CotepeExibeArquivo = False
         Try
             'Verifica qual local gerou o arquivo ja que a bematech grava o arquivo direto no winchester
-            If ClassesSelleRioNet.Configuracoes.Config.LeDadoArquivoIni("Sistema", "Path", "C:\Bematech\", ConfigDiretorioSistemaWindows & "BemaFI32.ini") <> "" Then
-                CaminhoArz = "C:\Bematech"
+            CaminhoIni = ClassesSelleRioNet.Configuracoes.Config.LeDadoArquivoIni("Sistema", "Path", "C:\Bematech\", ConfigDiretorioSistemaWindows & "BemaFI32.ini")
+            If CaminhoIni <> "" Then
+                CaminhoArz = CaminhoIni.TrimEnd("\"c)
             Else
                 If Alerta = False Then
                     CotepeExibeArquivo = False
