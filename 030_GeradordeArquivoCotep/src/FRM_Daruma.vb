@@ -139,9 +139,9 @@ Public Class FRM_Daruma
             If Not OpenECF.ValorRegistryECF("ECF", Config.Config_Perifericos_Modelo_ECF, "Path") Then
                 If Alerta Then ComCLS.MontaMsgBox("Erro ao ler diretório para geração do arquivo Cotepe !", 2, "DARUMA") : Exit Function Else : CotepeExibeArquivo = False : Exit Function
             Else
-                ' Files are always listed from C:\DARUMA. The registry value only has to be
+                ' Files are listed from the directory held in the registry value, which must be
                 ' non-empty.
-                If OpenECF.RetornoTexto <> "" Then CaminhoArz = "C:\DARUMA" Else : If Alerta Then ComCLS.MontaMsgBox("O diretório para geração do arquivo Cotepe nao está configurado !", 2, "DARUMA") : Exit Function Else : CotepeExibeArquivo = False : Exit Function
+                If OpenECF.RetornoTexto <> "" Then CaminhoArz = OpenECF.RetornoTexto Else : If Alerta Then ComCLS.MontaMsgBox("O diretório para geração do arquivo Cotepe nao está configurado !", 2, "DARUMA") : Exit Function Else : CotepeExibeArquivo = False : Exit Function
             End If
 
             ' This builds a new DataSet and table, so each listing replaces the rows instead of
