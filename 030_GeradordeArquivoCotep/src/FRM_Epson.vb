@@ -136,6 +136,8 @@ Public Class FRM_Epson
 
                         If OpenECF.CotepeArquivoECF(Config.Config_Perifericos_Modelo_ECF, DataInicio.ToShortDateString, DataInicio.ToShortDateString) = True Then
                             DataInicio = DateAdd(DateInterval.Day, 1, DataInicio)
+                            MovimentoPBR()
+                            pbPorcentagem.Refresh()
                         Else
                             LimpaTxtTela(False)
                             ComCLS.MontaMsgBox("Erro ao gerar o arquivo Cotepe !", 3, "Epson")
