@@ -33,6 +33,7 @@ Module Modulo
     Public Function ZipExtrairArquivo(ByVal Controle As Object, ByVal CaminhoZIP As String, ByVal NomeArquivoZip As String, ByVal Caminho As String, ByVal NomeArquivo As String, ByVal Senha As String) As Boolean
 
         ZipExtrairArquivo = False
+        Dim Aberto As Boolean = False
 
         Try
 
@@ -51,17 +52,25 @@ Module Modulo
             ' joined by plain concatenation, so CaminhoZIP and Caminho must end with a separator.
             Controle.Password = Senha
             Controle.OpenZip(CaminhoZIP & NomeArquivoZip)
+            Aberto = True
             ' With PreservePaths off, the entry lands directly in Caminho whatever folder it had
             ' inside the archive.
             Controle.PreservePaths = False
             Controle.BasePath = Caminho
             Controle.ExtractFile(NomeArquivo)
             Controle.Close()
+            Aberto = False
 
             ZipExtrairArquivo = True
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
+            If Aberto Then
+                Try
+                    Controle.Close()
+                Catch
+                End Try
+            End If
         End Try
 
     End Function
@@ -450,6 +459,7 @@ Module Modulo
             Checkconnection = False
             Return Checkconnection
         Finally
+            If webresp IsNot Nothing Then webresp.Close()
             webresp = Nothing
         End Try
 
@@ -690,6 +700,7 @@ Module Modulo
     Function ZipaArquivo(ByVal Controle As Object, ByVal CaminhoZIP As String, ByVal NomeArquivoZip As String, ByVal Caminho As String, ByVal NomeArquivo As String, ByVal DirInteiro As Boolean, ByVal Password As String) As Boolean
         Dim arquivos As System.IO.FileInfo
         Dim diretorio As System.IO.DirectoryInfo
+        Dim Aberto As Boolean = False
 
         ZipaArquivo = False
 
@@ -714,6 +725,7 @@ Module Modulo
             End If
 
             Controle.CreateZip(CaminhoZIP & NomeArquivoZip, "")
+            Aberto = True
             Controle.PreservePaths = False
             Controle.BasePath = ""
 
@@ -732,11 +744,18 @@ Module Modulo
 
 
             Controle.Close()
+            Aberto = False
 
             ZipaArquivo = True
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
+            If Aberto Then
+                Try
+                    Controle.Close()
+                Catch
+                End Try
+            End If
         End Try
 
     End Function
