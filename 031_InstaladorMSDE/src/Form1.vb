@@ -29,7 +29,7 @@ Public Class Form1
             Dim cmd As SqlCommand
             ' The sa password here must match the SAPWD passed to setup, and logging in as sa
             ' relies on SECURITYMODE=SQL.
-            Dim CnxExpress As New SqlConnection("data source=(local);Database=master; UID=sa; pwd=SA_PASSWORD_PLACEHOLDER;")
+            Using CnxExpress As New SqlConnection("data source=(local);Database=master; UID=sa; pwd=SA_PASSWORD_PLACEHOLDER;")
             ' The attach fails if DRAVEDEX already exists or a file is missing; the Catch
             ' shows that error.
             cmd = New SqlCommand("EXEC sp_attach_db 'DRAVEDEX','C:\Ms\DraveDex\Dados\DRAVEDEX.MDF','C:\Ms\DraveDex\Dados\DRAVEDEX.LDF'", CnxExpress)
@@ -37,6 +37,7 @@ Public Class Form1
             cmd.ExecuteNonQuery()
             cmd.Connection.Close()
             MsgBox("ATACHADO !")
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
