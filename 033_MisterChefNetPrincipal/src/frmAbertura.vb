@@ -31,11 +31,15 @@ Public Class frmAbertura
             cProc.GeraMD5All(Detalhado, Resumo)
             ComCls.GravaDadosArqAuxPAFECF(Resumo)
             ComCls.GravaDadosPAFECF(Resumo)
-            Me.lblPathMD5.Text = "Lista de arquivos e MD5: " & Detalhado
+            Me.Invoke(New Action(Of String)(AddressOf AtualizaLblPathMD5), "Lista de arquivos e MD5: " & Detalhado)
             Application.DoEvents()
         Catch ex As Exception
             ComCls.cErro.GravaLogErro(ex, Me, "", False)
         End Try
+    End Sub
+
+    Private Sub AtualizaLblPathMD5(ByVal texto As String)
+        Me.lblPathMD5.Text = texto
     End Sub
 
     Public Function getPed() As Boolean
