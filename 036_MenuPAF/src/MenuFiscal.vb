@@ -330,11 +330,13 @@ Public Class MenuFiscal
             ' True only when FrmVenda, upper-cased, is one of the five sale screen names, so
             ' "Mesa" and "MESA" both match. Any other screen name leaves the printer items
             ' enabled.
-            blnLiberaMenu = UCase(cUsarCLS.FrmVenda) = "BALCÃO"
-            blnLiberaMenu = UCase(cUsarCLS.FrmVenda) = "CARTÃO" Or blnLiberaMenu
-            blnLiberaMenu = UCase(cUsarCLS.FrmVenda) = "MESA" Or blnLiberaMenu
-            blnLiberaMenu = UCase(cUsarCLS.FrmVenda) = "ENTREGA" Or blnLiberaMenu
-            blnLiberaMenu = UCase(cUsarCLS.FrmVenda) = "BALCÃO TOUCH" Or blnLiberaMenu
+            If cUsarCLS IsNot Nothing Then
+                blnLiberaMenu = UCase(cUsarCLS.FrmVenda) = "BALCÃO"
+                blnLiberaMenu = UCase(cUsarCLS.FrmVenda) = "CARTÃO" Or blnLiberaMenu
+                blnLiberaMenu = UCase(cUsarCLS.FrmVenda) = "MESA" Or blnLiberaMenu
+                blnLiberaMenu = UCase(cUsarCLS.FrmVenda) = "ENTREGA" Or blnLiberaMenu
+                blnLiberaMenu = UCase(cUsarCLS.FrmVenda) = "BALCÃO TOUCH" Or blnLiberaMenu
+            End If
             ' Printer items are disabled only on a sale screen while fiscal mode is not
             ' started. Elsewhere they stay enabled, and ValidaRetaguarda stops the click
             ' instead.
