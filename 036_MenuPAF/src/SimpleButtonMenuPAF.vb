@@ -62,6 +62,14 @@ Partial Public Class SimpleButtonMenuPAF
         ShouldSerializeFontColorMenu = (DrawingForeColorMenu <> Nothing)
     End Function
 
+    Private Sub ResetForeColorMenu()
+        ResetFontColorMenu()
+    End Sub
+
+    Private Function ShouldSerializeForeColorMenu() As Boolean
+        Return ShouldSerializeFontColorMenu()
+    End Function
+
 
     Dim DrawingFontMenu As System.Drawing.Font
     Public Property FontMenu() As System.Drawing.Font
@@ -100,7 +108,7 @@ Partial Public Class SimpleButtonMenuPAF
             ' button is still created.
             objTaldaVia.AddButtonInDropDown(PopUpTela)
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -112,7 +120,7 @@ Partial Public Class SimpleButtonMenuPAF
             cItensMenuFiscal.UsarECF = UsarECF
             cItensMenuFiscal.ExibirItensECF = blnExibirItensECF
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
