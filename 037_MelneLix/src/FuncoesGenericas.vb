@@ -39,10 +39,12 @@ Module FuncoesGenericas
 
             SetBasicAuthHeader(oRequest, strUsuario, strSenha)
 
-            Dim oResponse As HttpWebResponse = oRequest.GetResponse()
-            oReader = New StreamReader(oResponse.GetResponseStream())
-            Dim strResult As String = oReader.ReadToEnd()
-            Return strResult
+            Using oResponse As HttpWebResponse = oRequest.GetResponse()
+                oReader = New StreamReader(oResponse.GetResponseStream())
+                Dim strResult As String = oReader.ReadToEnd()
+                oReader.Close()
+                Return strResult
+            End Using
         Catch ex As System.Net.WebException
             GravaLogErro(ex, , Link)
             ExibeMensagemErro(ex)
@@ -84,6 +86,7 @@ Module FuncoesGenericas
                 oRequest.Proxy.Credentials = New NetworkCredential(strUsuarioProxy, strSenhaProxy, strdominioProxy)
             End If
             reponse = oRequest.GetResponse
+            reponse.Close()
             Return True
         Catch ex As System.Net.WebException
             GravaLogErro(ex)
