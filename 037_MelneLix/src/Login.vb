@@ -97,7 +97,7 @@ Public Class Login
             strTexto = Mid(strTexto, 2)
             strTexto = Left(strTexto, Len(strTexto) - 1)
             strVet = Split(strTexto, ",")
-            For intCont = 0 To UBound(strVet) + 1
+            For intCont = 0 To UBound(strVet)
                 strTexto = strVet(intCont)
                 If InStr(strTexto, Campo) Then
                     If Campo = "token" Then
@@ -112,6 +112,7 @@ Public Class Login
                     End If
                 End If
             Next
+            If intCont > UBound(strVet) Then strTexto = ""
             strTexto = Replace(strTexto, Chr(39), "")
             Return strTexto
         Catch ex As Exception
