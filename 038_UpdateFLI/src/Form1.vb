@@ -132,6 +132,7 @@ Public Class Form1
 
             Timer1.Enabled = True
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Function
