@@ -7,6 +7,8 @@ Imports System.Windows.Forms
 ''' </summary>
 Public Class AsyncManager
     Private asyncThread As Thread
+    Private m_Concluido As Boolean
+    Private ReadOnly m_Sincronia As New Object
     Public Property FormLoading() As IBarraProgresso = New frmBarraProgresso
     Private m_MessageProgressBar As String
     Public Property MessageProgressBar() As String
@@ -61,6 +63,9 @@ Public Class AsyncManager
                 mThread.FormOwner = FormLoading
             End If
             AddHandler mThread.ThreadComplete, AddressOf ThreadComplete
+            SyncLock m_Sincronia
+                m_Concluido = False
+            End SyncLock
             asyncThread = New Thread(New ThreadStart(AddressOf mThread.DoWork))
             asyncThread.Name = "AsyncManager"
             asyncThread.Start()
@@ -75,20 +80,38 @@ Public Class AsyncManager
     End Sub
 
     Private Sub ShowLoading()
-        ' This is process-wide. ThreadComplete closes the form from the worker thread, not the
-        ' UI thread.
+        ' This is process-wide. ThreadComplete closes the form on the UI thread when it is a Form.
         Control.CheckForIllegalCrossThreadCalls = False
+        Dim frm As Form = TryCast(FormLoading, Form)
+        If frm IsNot Nothing Then AddHandler frm.Shown, AddressOf FormLoading_Shown
         FormLoading.ShowDialog()
+        If frm IsNot Nothing Then RemoveHandler frm.Shown, AddressOf FormLoading_Shown
+    End Sub
+
+    Private Sub FormLoading_Shown(ByVal sender As Object, ByVal e As EventArgs)
+        SyncLock m_Sincronia
+            If m_Concluido Then DirectCast(sender, Form).Close()
+        End SyncLock
     End Sub
 
     Public Sub ThreadComplete(ByVal sender As [Object], ByVal e As System.ComponentModel.HandledEventArgs)
-        ' This runs on the worker thread. The thread starts before ShowDialog, so the delay
-        ' gives the caller time to open the dialog before it is closed.
-        Thread.Sleep(300)
+        ' This runs on the worker thread. The thread starts before ShowDialog, so a form not yet
+        ' shown is closed by its Shown handler; otherwise Close is marshalled to the UI thread.
         If FormLoading Is Nothing Then
             Return
         End If
-        FormLoading.Close()
+        Dim frm As Form = TryCast(FormLoading, Form)
+        If frm Is Nothing Then
+            Thread.Sleep(300)
+            FormLoading.Close()
+            Return
+        End If
+        SyncLock m_Sincronia
+            m_Concluido = True
+            If frm.IsHandleCreated Then
+                frm.BeginInvoke(New MethodInvoker(AddressOf frm.Close))
+            End If
+        End SyncLock
     End Sub
     Private Sub ConfigurarFormLoading()
         If FormLoading Is Nothing Then
