@@ -72,7 +72,7 @@ Public Class LoyaltyDatabase
 
     Public Function ComandoExcuta(ByVal ConnBD As String, ByVal Comando As String, ByVal Remoto As Boolean) As Boolean
 
-        Dim cConnexao As SqlConnection
+        Dim cConnexao As SqlConnection = Nothing
         Dim cComando As SqlCommand
         Dim Retornocomando As Integer
 
@@ -89,6 +89,8 @@ Public Class LoyaltyDatabase
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If cConnexao IsNot Nothing Then cConnexao.Dispose()
         End Try
 
     End Function
