@@ -482,6 +482,7 @@ Public Class ClsExecutaScript
             If Not ClasseFuncoesGerais.InserirAtualizaRegistro(FuncoesDados.ConexaoFuncoesDados, _SQLDrop.ToString, Configuracoes.Config.TemWEB) Then
                 Return False
             End If
+            Return True
 
 
         Catch ex As Exception
