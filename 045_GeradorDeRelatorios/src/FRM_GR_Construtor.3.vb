@@ -197,6 +197,7 @@ Partial Public Class FRM_GR_Construtor
             ' In web mode the grid is emptied instead of reloaded.
             If Config.TemWEB Then
                 GridControl2.DataSource = Nothing
+                FinalizaGravacao = True
                 Exit Function
             End If
 
@@ -214,6 +215,8 @@ Partial Public Class FRM_GR_Construtor
                     End If
                 Next
             End If
+
+            FinalizaGravacao = True
 
         Catch ex As Exception
             MontaMsgErro(ex.Message, True)
