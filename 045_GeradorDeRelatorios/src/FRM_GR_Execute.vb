@@ -146,7 +146,7 @@ Public Class FRM_GR_Execute
                     AddMyControlsCheck(iPos1, iPos2, iTamPar, iFirstCal, "CK_" + CaptionName, CaptionName, "FALSE")
                     x += 1
                     If x = 4 Then
-                        iPos2 = iPos2 + 30
+                        iPos2 = iPos2 + 30 : iPos3 = iPos2
                         iPos1 = 48 : x = 0 : xLine = xLine + 1
                     Else
                         iPos2 = iPos3
@@ -683,7 +683,7 @@ Public Class FRM_GR_Execute
                         cTitulo = cTitulo.Replace("(#" + ctrl.Name.ToUpper + "#)", ctrl.Text)
                         cSubTitulo = cSubTitulo.Replace("(#" + ctrl.Name.ToUpper + "#)", ctrl.Text)
                     Else
-                        cSQL = cSQL.Replace("\(#" + ctrl.Name.ToUpper + "#)\", ctrl.Text)
+                        cSQL = Microsoft.VisualBasic.Strings.Replace(cSQL, "\(#" + ctrl.Name.ToUpper + "#)\", ctrl.Text.Replace("'", "''"), 1, -1, Microsoft.VisualBasic.CompareMethod.Text)
                         cTitulo = cTitulo.Replace("(#" + ctrl.Name.ToUpper + "#)", ctrl.Text)
                         cSubTitulo = cSubTitulo.Replace("(#" + ctrl.Name.ToUpper + "#)", ctrl.Text)
                     End If
@@ -709,6 +709,9 @@ Public Class FRM_GR_Execute
             SubTituloSql = cSubTitulo
 
         Catch ex As Exception
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -729,7 +732,7 @@ Public Class FRM_GR_Execute
         Me.Refresh()
         For i = 0 To sender.DataRowCount - 1
             If sender.GetRowCellDisplayText(i, "Marcar") = "Checked" Then
-                strInSQL.Append(IIf(IsNumeric(sender.GetRowCellDisplayText(i, sender.ViewCaption)), sender.GetRowCellDisplayText(i, sender.ViewCaption), "'" & sender.GetRowCellDisplayText(i, sender.ViewCaption) & "'") & ", ")
+                strInSQL.Append(IIf(IsNumeric(sender.GetRowCellDisplayText(i, sender.ViewCaption)), sender.GetRowCellDisplayText(i, sender.ViewCaption), "'" & CStr(sender.GetRowCellDisplayText(i, sender.ViewCaption)).Replace("'", "''") & "'") & ", ")
             End If
         Next
 
@@ -766,7 +769,7 @@ Public Class FRM_GR_Execute
                 grid.SetRowCellValue(i, "Marcar", Marcar)
                 If grid.GetRowCellDisplayText(i, "Marcar") = "Checked" Then
                     strInSQL.Append(IIf(IsNumeric(grid.GetRowCellDisplayText(i, grid.ViewCaption)), grid.GetRowCellDisplayText(i, grid.ViewCaption),
-                     "'" + grid.GetRowCellDisplayText(i, grid.ViewCaption) + "'") & ", ")
+                     "'" + grid.GetRowCellDisplayText(i, grid.ViewCaption).Replace("'", "''") + "'") & ", ")
                 End If
             Next
             Me.Refresh()
