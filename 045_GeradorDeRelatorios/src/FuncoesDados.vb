@@ -42,6 +42,7 @@ Module FuncoesDados
             ' that of the user who typed the password. Only code "9999" gets past this point.
             If ConfigUsuarioCodigo <> "9999" Then
                 MontaMsgBoxLocal("Acesso negado !" & vbCr & "Somente usuário Master é permitido !", 2, paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If ComCLS.ChecaDireitoAcesso("VISUALIZA RELATORIOS GERADOS", ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
@@ -98,6 +99,7 @@ Module FuncoesDados
             End If
             If ComCLS.ChecaDireitoAcesso("VISUALIZA RELATORIOS GERADOS", ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If ValorTemOriginalWEB() = False Then
@@ -155,6 +157,7 @@ Module FuncoesDados
             End If
             If ComCLS.ChecaDireitoAcesso("VISUALIZA RELATORIOS GERADOS", ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If ValorTemOriginalWEB() = False Then
@@ -175,6 +178,8 @@ Module FuncoesDados
             End If
             'se o sql veio em branco, não mostra
             If ConsultaSqlTratada.Trim.Length = 0 Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
                 Return False
             End If
             Dim ObjFormVisualizador As New FRM_GR_Visualizador_Relatorio
@@ -451,7 +456,7 @@ Restart:
 
     ''' <summary>
     ''' Controle is late-bound and must expose ExportToXls. The fixed folder is created whatever
-    ''' DiretorioInicial holds. Errors are swallowed, and Finally always puts back the default
+    ''' DiretorioInicial holds. Errors are shown in a message box, and Finally always puts back the default
     ''' cursor.
     ''' </summary>
     Public Sub ExportaRelatoriosExcel(ByVal Controle As Object, ByVal DiretorioInicial As String, ByVal NomeArquivoOriginal As String, ByVal Filtro As String)
@@ -468,6 +473,7 @@ Restart:
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             Cursor.Current = System.Windows.Forms.Cursors.Default
         End Try
