@@ -254,7 +254,7 @@ Public Class Frm_Principal_Impressao
                                     Altera_Linha(TextBox2.Text, "0", 15, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text.ToString)
                                     TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
                                     Try
-                                        If UCase(Le_Linha(TextBox2.Text, 2)) <> Destino Then
+                                        If UCase(Le_Linha(TextBox2.Text, 2)) <> UCase(Destino) Then
                                             ' Implementacao para NF-e
                                             Dim NF As String
                                             NF = Le_Linha(TextBox2.Text, 16)
@@ -292,7 +292,7 @@ Public Class Frm_Principal_Impressao
                                             Cabec = Cabec + "999"
                                             If Grava_Arquivo_Texto("\\" & NomeMaquina(Le_Linha(TextBox2.Text, 1)) & "\Spool\Erros\" & ListView1.Items(i).Text.ToString, Cabec) Then
                                             Else
-                                                Grava_Arquivo_Texto("C:\Spool\Erros\" & ListView1.Items(i).Text.ToString, Cabec)
+                                                Grava_Arquivo_Texto("C:\Ms\Spool\Erros\" & ListView1.Items(i).Text.ToString, Cabec)
                                             End If
                                         End If
                                         Dim msg As String
