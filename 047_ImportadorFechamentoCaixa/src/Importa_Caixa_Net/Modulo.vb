@@ -131,6 +131,7 @@ Module Modulo
             frm.tela = tela
             frm.tipo = tipo
             frm.ShowDialog()
+            frm.Dispose()
             frm = Nothing
 
             If ClassesMisterChefNet.ClasseFuncoesGerais.AcessoPermitido Then
