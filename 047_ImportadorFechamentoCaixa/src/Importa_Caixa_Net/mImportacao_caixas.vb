@@ -1034,7 +1034,7 @@ paraCaixa:
         'Carregar todas as tabelas do banco de dados.
         tabelas = carregarTabelas(conexaoAccess)
 
-        If Not tabelas Is Nothing And tabelas.Count > 0 Then
+        If Not tabelas Is Nothing AndAlso tabelas.Count > 0 Then
 
             'Iterar por todos os nomes das tabelas.
             For Each item As String In tabelas
@@ -1121,7 +1121,8 @@ paraCaixa:
 
                             End If
 
-                            If Not ComCls.CaixaRecebidoInsert(ConexaoDados, arquivo, item.ToUpper) Then
+                            If mapeamentoNomeCampos Is Nothing OrElse Not ComCls.CaixaRecebidoInsert(ConexaoDados, arquivo, item.ToUpper) Then
+                                conexaoAccess.Dispose()
                                 Return False
                             End If
 
@@ -1133,6 +1134,7 @@ paraCaixa:
                             transacao.Rollback()
                         End If
 
+                        conexaoAccess.Dispose()
                         Throw ex
                     Finally
                         If conexaoSQLAtiva.State = ConnectionState.Closed Then
@@ -1333,13 +1335,15 @@ paraCaixa:
                 conexaoOleDb.ConnectionString = "Provider=Microsoft.jet.oledb.4.0;Data Source=" & Path.Combine(arquivoZIP.Directory.FullName, Mid(arquivoZIP.Name, 1, Len(arquivoZIP.Name) - 4) & ".mdb") & ";Persist Security Info=False"
                 conexaoOleDb.Open()
 
-                'TABLE is the only restriction by which we filter in this example. 
-                arrSchemaCollectionInfo(3) = "Table"
+                Try
+                    'TABLE is the only restriction by which we filter in this example. 
+                    arrSchemaCollectionInfo(3) = "Table"
 
-                Dim dadosSchema As DataTable = conexaoOleDb.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, arrSchemaCollectionInfo)
-
-                conexaoOleDb.Close()
-                conexaoOleDb.Dispose()
+                    Dim dadosSchema As DataTable = conexaoOleDb.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, arrSchemaCollectionInfo)
+                Finally
+                    conexaoOleDb.Close()
+                    conexaoOleDb.Dispose()
+                End Try
 
                 Return True
             Else
