@@ -15,7 +15,7 @@ Public Class Mega
     Private diretorio As String
 
     Public Sub New()
-        Me.New(Now, Now, "c:\ms\misterchefnet\integrador\mega")
+        Me.New(Now.ToShortDateString(), Now.ToShortDateString(), "c:\ms\misterchefnet\integrador\mega")
     End Sub
 
     Public Sub New(ByVal inicio As String, ByVal fim As String, ByVal diretorio As String)
@@ -75,10 +75,10 @@ Public Class Mega
             sql += vbTab + "a.[centro_custo], " + vbCrLf
             sql += vbTab + "c.[loja], " + vbCrLf
             sql += vbTab + "c.[data vencimento], " + vbCrLf
-            ' Style 101 renders mm/dd/yyyy without the time, so the cast back truncates to
+            ' Style 112 renders yyyymmdd without the time, so the cast back truncates to
             ' midnight and groups all openings of one day. The group by and order by repeat
             ' this expression and must stay identical to it.
-            sql += vbTab + "cast(convert(varchar(30), c.[data/hora abertura], 101) as [smalldatetime]) [data movimento], " + vbCrLf
+            sql += vbTab + "cast(convert(varchar(30), c.[data/hora abertura], 112) as [smalldatetime]) [data movimento], " + vbCrLf
             sql += vbTab + "sum(c.[valor apurado]) [valor apurado], " + vbCrLf
             sql += vbTab + "b.[formadepagamento], " + vbCrLf
             sql += vbTab + "b.[codtipodedocumento], " + vbCrLf
@@ -99,7 +99,7 @@ Public Class Mega
             sql += vbTab + "a.[centro_custo], " + vbCrLf
             sql += vbTab + "c.[loja], " + vbCrLf
             sql += vbTab + "c.[data vencimento], " + vbCrLf
-            sql += vbTab + "cast(convert(varchar(30), c.[data/hora abertura], 101) as [smalldatetime]), " + vbCrLf
+            sql += vbTab + "cast(convert(varchar(30), c.[data/hora abertura], 112) as [smalldatetime]), " + vbCrLf
             sql += vbTab + "b.[formadepagamento], " + vbCrLf
             sql += vbTab + "b.[codtipodedocumento], " + vbCrLf
             sql += vbTab + "b.[codconddepagamento], " + vbCrLf
@@ -109,7 +109,7 @@ Public Class Mega
             sql += vbTab + "sum([valor apurado]) > 0 " + vbCrLf
             sql += "order by " + vbCrLf
             sql += vbTab + "c.[loja], " + vbCrLf
-            sql += vbTab + "cast(convert(varchar(30), c.[data/hora abertura], 101) as [smalldatetime])," + vbCrLf
+            sql += vbTab + "cast(convert(varchar(30), c.[data/hora abertura], 112) as [smalldatetime])," + vbCrLf
             sql += vbTab + "b.[codtipodedocumento]"
             bd = New Banco(cnStr)
             dr = bd.dr(sql)
