@@ -180,8 +180,8 @@ Public Class Microsiga
                     hora = Texto.fixo(Replace(Util.Hora.formato(CType(dr("data/hora venda"), String), False), ":", ""), 6, 1)
                     codigo = Texto.fixo(Numero.fixo(CType(dr("código referência"), String), 13, True), 13, 1)
                     ' The separator is dropped, leaving two implied decimals: 1.5 -> "0150"
-                    ' under a culture that uses a comma. Only a comma is removed.
-                    quantidade = Texto.fixo(Replace(Numero.c_double(CType(dr("quantidade"), String)).ToString("00.00"), ",", ""), 4, 1)
+                    ' whether the culture uses a comma or a dot.
+                    quantidade = Texto.fixo(Replace(Replace(Numero.c_double(CType(dr("quantidade"), String)).ToString("00.00"), ",", ""), ".", ""), 4, 1)
                     ' For example, 12.5 -> "0000000001250": 13 digits with two implied
                     ' decimals.
                     valor = Texto.fixo(Replace(Numero.c_double(CType(dr("preço"), String)).ToString("00000000000.00"), ",", ""), 13, 1)
