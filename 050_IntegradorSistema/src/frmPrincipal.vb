@@ -61,7 +61,7 @@ Public Class frmPrincipal
                 Exit Sub
             End If
 
-            fbdCaminho.ShowDialog()
+            If fbdCaminho.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
             ' Only a non-blank path is saved.
             If Not Trim(fbdCaminho.SelectedPath) = "" Then
