@@ -270,11 +270,11 @@ Public Class ClsEntregaProgramada
                     valorFormatado = valor.Trim : RetornoECF_GerencialX = ""
                     If forma.Length >= 0 And valorFormatado.Length >= 0 Then
 
-                        If C_decCampo(ComCLS.EntregaCARTAO) <> 0 Then
+                        If C_decCampo(ComCLS.EntregaCARTAO) <> 0 AndAlso Dados.Length > 3 AndAlso Dados(3).Trim = "3" Then
                             If Config.Config_ImprimirBandeiraCartaoNoPagamentoDoCupomFiscal Then
                                 Dim sql = $"SELECT top 1 * FROM [FormasDePagamentoECF] WHERE [FormaPagamento] = '{Replace(forma, "'", "''")}' AND NumSerieECF = '{Config.Config_Perifericos_Serie_ECF}'"
                                 Dim dt = ComCLS.GetDataTable(Config.ConexaoDadosLocal, sql, True)
-                                If dt IsNot Nothing AndAlso dt.Rows.Count = 0 Then
+                                If dt Is Nothing OrElse dt.Rows.Count = 0 Then
                                     forma = "Cartao"
                                 Else
                                     forma = dt.Rows(0)("FormaPagamento").ToString()
@@ -474,7 +474,7 @@ Public Class ClsEntregaProgramada
             Dim x As Int16
             For x = 0 To ds.Tables(0).Rows.Count - 1
                 If Not IsDBNull(ds.Tables(0).Rows(x)("Valor")) Then
-                    strTotal += ds.Tables(0).Rows(x)("Ordenador") & "#" & ds.Tables(0).Rows(x)("Forma de Pagamento") & ":#" & ds.Tables(0).Rows(x)("Valor") & ";"
+                    strTotal += ds.Tables(0).Rows(x)("Ordenador") & "#" & ds.Tables(0).Rows(x)("Forma de Pagamento") & ":#" & ds.Tables(0).Rows(x)("Valor") & "#" & ds.Tables(0).Rows(x)("Codigo") & ";"
                 End If
             Next
             Return strTotal
@@ -690,6 +690,7 @@ Public Class ClsEntregaProgramada
             marcarCaixaLocal(ArmazenaPedido, True, True)
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", False)
+            Return False
         End Try
         Return True
     End Function
@@ -786,6 +787,7 @@ Public Class ClsEntregaProgramada
                     ValorSinal = FormataPreco(SinalRecebido)
                 End If
             End If
+            Return True
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", False)
         End Try
