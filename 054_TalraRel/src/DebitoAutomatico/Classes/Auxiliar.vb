@@ -101,7 +101,7 @@ Public Class Auxiliar
         total = listaMultiplicacao.Sum()
         rRes = Convert.ToInt32(total.ToString().Substring(total.ToString().Length - 1))
 
-        digitoGerador = 10 - rRes
+        digitoGerador = (10 - rRes) Mod 10
         Return digitoGerador
     End Function
 
