@@ -216,7 +216,7 @@ Public Class ProcessadorDebitoAutomatico
 
     ''' <summary>
     ''' Only records with ReceberEmail are sent. A missing template gives no text, and the record is
-    ''' skipped without being listed. A send fails only when it throws. Each failure is listed as
+    ''' skipped without being listed. A record fails only when building or sending its email throws. Each failure is listed as
     ''' CodigoTaxa-Loja:CodigoLoja-EmailLoja and the loop goes on.
     ''' </summary>
     Private Function EnviarEmail_DebitoAutomatico(registros As List(Of RegistroE), cabecalho As RegistroA) As List(Of String)
@@ -229,12 +229,12 @@ Public Class ProcessadorDebitoAutomatico
 
             For i = 0 To registros.Count - 1
                 If registros(i).ReceberEmail Then
-                    email = MontarTextoEmail_DebitoAutomatico(registros(i), cabecalho, Subject)
-                    If email = "" Then
-                        Continue For
-                    End If
-
                     Try
+                        email = MontarTextoEmail_DebitoAutomatico(registros(i), cabecalho, Subject)
+                        If email = "" Then
+                            Continue For
+                        End If
+
                         temEmail = objClassesInternet.EnviarEmail(registros(i).EmailLoja, ClassesDraveDex.Configuracoes.Config.Config_Email_SmtpRemetente, ClassesDraveDex.Configuracoes.Config.Config_Email_SmtpServer, Subject, "", email, ClassesDraveDex.Configuracoes.Config.Config_Email_SmtpUser, ClassesDraveDex.Configuracoes.Config.Config_Email_SmtpPassword, ClassesDraveDex.Configuracoes.Config.Config_Email_SmtpPorta, ClassesDraveDex.Configuracoes.Config.Config_Email_SmtpSSL, True, cabecalho.EmailCentral, True)
                     Catch ex As Net.Mail.SmtpException
                         listaNaoEncaminhada.Add(String.Format("{0}-Loja:{1}-{2}", registros(i).CodigoTaxa.ToString, registros(i).CodigoLoja.ToString, registros(i).EmailLoja))
@@ -274,7 +274,7 @@ Public Class ProcessadorDebitoAutomatico
                 Dim email As String
                 ' Templates must be saved as ISO-8859-1 or accented text is misread.
                 Dim linhas As List(Of String) = File.ReadAllLines(filename, Encoding.GetEncoding("ISO8859-1")).ToList()
-                Dim linhaASSUNTO As Integer
+                Dim linhaASSUNTO As Integer = -1
 
                 For k As Integer = 0 To linhas.Count - 1
                     ' A line containing ASSUNTO becomes the subject, with tags stripped, and stays
@@ -309,6 +309,7 @@ Public Class ProcessadorDebitoAutomatico
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", False)
+            Throw
         End Try
     End Function
 
