@@ -65,7 +65,7 @@ Public Class RegistroF
     Public Property UsoDaEmpresa() As String
     Public Property ReservadoParaFuturo() As String
         Get
-            Return _status
+            Return _reservadoParaFuturo
         End Get
 
         Set(ByVal value As String)
