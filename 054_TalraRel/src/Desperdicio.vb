@@ -264,11 +264,12 @@ Public Class Desperdicio
         ' Quantities of 1 or less, fractions included, are written off as they are, without a
         ' dialog. Otherwise the value left in the form after it closes is returned.
         If Quantidade > 1 Then
-            Dim Frm As New FRM_Quantidade
-            Frm.ItemNome = CodigoNomeItem
-            Frm.Quantidade = Quantidade
-            Frm.ShowDialog()
-            Return Frm.Quantidade
+            Using Frm As New FRM_Quantidade
+                Frm.ItemNome = CodigoNomeItem
+                Frm.Quantidade = Quantidade
+                Frm.ShowDialog()
+                Return Frm.Quantidade
+            End Using
         End If
         Return Quantidade
     End Function
