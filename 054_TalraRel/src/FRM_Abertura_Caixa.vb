@@ -14,6 +14,7 @@ Public Class FRM_Abertura_Caixa
     ''' terminal leaves that terminal's lock in place.
     ''' </summary>
     Private arzControle As Boolean = False
+    Private frmFechando As Boolean = False
 
     Public Sub New()
 
@@ -413,7 +414,7 @@ ProsseguiAbertura:
             End If
         Catch ex As Exception
         Finally
-            Timer2.Enabled = True
+            If frmFechando = False Then Timer2.Enabled = True
         End Try
     End Sub
 
@@ -438,6 +439,7 @@ ProsseguiAbertura:
     Private Sub FRM_Abertura_Caixa_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
             ' The timer is stopped first so no tick runs during close.
+            frmFechando = True
             Me.Timer2.Enabled = False
             If arzControle = True Then Call FrmControle(ConexaoDadosLocal, True)
         Catch ex As Exception
