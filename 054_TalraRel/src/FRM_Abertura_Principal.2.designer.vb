@@ -759,7 +759,7 @@ Partial Class FRM_Abertura_Principal
         '
         Me.btnMenuGraficos_Geral.Caption = "Graficos"
         Me.btnMenuGraficos_Geral.Id = 85
-        Me.btnMenuGraficos_Geral.ImageIndex = 9
+        Me.btnMenuGraficos_Geral.ImageIndex = 15
         Me.btnMenuGraficos_Geral.Name = "btnMenuGraficos_Geral"
         '
         'btnMenuRelatoriosMalaDireta
