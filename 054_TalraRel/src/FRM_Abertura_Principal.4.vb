@@ -17,6 +17,7 @@ Partial Public Class FRM_Abertura_Principal
     Private Function md5() As Boolean
         Try
             Config.paf_md5 = Replace(Replace(Replace(Trim(Util.FileIO.ReaderFileIO("c:\ms\misterchefnet\pdv\MD5.txt", False)), Chr(0), ""), Chr(13), ""), Chr(10), "")
+            md5 = True
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "Arquivo não encontrado: c:\ms\misterchefnet\pdv\MD5.txt", False)
         End Try
@@ -41,6 +42,7 @@ Partial Public Class FRM_Abertura_Principal
                 MsgBox("Operador trocado!", MsgBoxStyle.Information, Config.paf_nome)
             End If
         Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, Me, "", False)
         End Try
     End Sub
 
@@ -128,7 +130,7 @@ Partial Public Class FRM_Abertura_Principal
                     System.Windows.Forms.Application.DoEvents()
 
                     Do While statusInventario = 1
-                        UltimoDataInventarioSPED()
+                        If UltimoDataInventarioSPED() = Nothing Then Exit Do
                         Thread.Sleep(1000)
                     Loop
 
@@ -184,6 +186,7 @@ Partial Public Class FRM_Abertura_Principal
 
     Private Function RetornaHorarioInventarioSPED() As DateTime
         Try
+            RetornaHorarioInventarioSPED = Convert.ToDateTime("08:00:00")
             Dim sql As String
             Dim DsUltimoInventarioSPED As DataSet
 
@@ -193,7 +196,7 @@ Partial Public Class FRM_Abertura_Principal
             End If
 
             If FuncoesDados.RetornaConsulta(DsUltimoInventarioSPED, Config.ConexaoDados, sql, False) Then
-                If Not IsDBNull(DsUltimoInventarioSPED.Tables(0).Rows(0)("hora_inicio_inventario_SPED")) Then
+                If DsUltimoInventarioSPED.Tables(0).Rows.Count > 0 AndAlso Not IsDBNull(DsUltimoInventarioSPED.Tables(0).Rows(0)("hora_inicio_inventario_SPED")) Then
                     RetornaHorarioInventarioSPED = Convert.ToDateTime(DsUltimoInventarioSPED.Tables(0).Rows(0)("hora_inicio_inventario_SPED"))
                 Else
                     RetornaHorarioInventarioSPED = Convert.ToDateTime("08:00:00")
