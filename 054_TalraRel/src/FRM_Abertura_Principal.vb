@@ -323,8 +323,10 @@ Partial Public Class FRM_Abertura_Principal
             End If
 
         Catch ex As Exception
-            ' Exceptions are only logged, and the window is still maximized.
+            ' Exceptions are logged and the form is closed, as when abertura fails.
             ComCLS.cErro.GravaLogErro(ex, Me, "", False)
+            Me.Close()
+            Exit Sub
         End Try
 
         Me.WindowState = FormWindowState.Maximized
