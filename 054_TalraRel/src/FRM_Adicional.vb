@@ -516,9 +516,9 @@ Public Class FRM_Adicional
 
                 End If
 
-                Me.txtCodigoProduto.Text = FuncoesDados.ArmazenaCodigoCardapio
+                Me.txtCodigoComposto.Text = FuncoesDados.ArmazenaCodigoCardapio
 
-                BuscaProduto(Me.txtCodigoProduto.Text, True)
+                BuscaProduto(Me.txtCodigoComposto.Text, True)
 
                 e.Handled = False
 
@@ -815,7 +815,7 @@ Public Class FRM_Adicional
 
             FuncoesDados.FrmEvento()
 
-            GoTo 4
+            GoTo 3
 
 3:          If Licenca_Multilojas = False Then
 
