@@ -22,6 +22,7 @@ Public Class FRM_Agrupamento
         ' prepared.
         DevExpress.Skins.SkinManager.Default.RegisterAssembly(GetType(DevExpress.UserSkins.TaldaviaMisterChefSkindefault).Assembly)
         If PageLoad() = False Then
+            PodeFechar = True
             Me.Close()
             Exit Sub
         End If
@@ -223,7 +224,7 @@ Public Class FRM_Agrupamento
                 Exit Function
             End If
 
-            ControleTeclado1.TabIndex = "2"
+            ControleTeclado1.Tag = "2"
             ControleTeclado1.DisplayFocus()
             AnalisaEnterMesaAgrupada = True
         Catch ex As Exception
