@@ -436,6 +436,8 @@ Public Class FRM_Ajusta_Numeracao_BNF
 
             Resultado = True
         Catch ex As Exception
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
         Return Resultado
     End Function
