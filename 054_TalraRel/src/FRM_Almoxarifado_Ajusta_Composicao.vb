@@ -131,7 +131,10 @@ Public Class FRM_Almoxarifado_Ajusta_Composicao
                         End If
 
                         'ATUALIZA A QUANTIDADE
-                        AtualizaQuantidade(GridView1.GetRowCellDisplayText(ContLinhas, "Código Produto"), CDbl2(ComCLS.Retorno1), GridView1.GetRowCellDisplayText(ContLinhas, "Guid"))
+                        If AtualizaQuantidade(GridView1.GetRowCellDisplayText(ContLinhas, "Código Produto"), CDbl2(ComCLS.Retorno1), GridView1.GetRowCellDisplayText(ContLinhas, "Guid")) = False Then
+                            Finaliza = False
+                            Exit Function
+                        End If
 
                     End If
                     '-------------------------------------------------------------------------------------------------------------------------------------------------
