@@ -108,7 +108,7 @@ Public Class E2
                                & "{6:D9}"
 
         GerarTextoFormatado = String.Format(formatoA01, New Object() {TipoRegistro, _
-                                                    Util.Texto.LimparTexto(Cnpj), _
+                                                    Util.Texto.LimparTexto(Cnpj).PadLeft(14, "0"c), _
                                                     Util.Texto.LimparTexto(Codigo), _
                                                     Descricao, _
                                                     Unidade, _

@@ -28,7 +28,7 @@ Public Class R03
                             NumeroUsuario, _
                             Crz, _
                             TotalizadorParcial, _
-                            Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorAcumulado.ToString)))
+                            Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorAcumulado.ToString)).PadLeft(13, "0"c))
     End Function
 End Class
 End Namespace

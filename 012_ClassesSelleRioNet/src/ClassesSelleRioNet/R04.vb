@@ -43,17 +43,17 @@ Public Class R04
                              Ccf, _
                              Coo, _
                              Util.Texto.LimparTexto(DataInicioEmissao), _
-                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(SubtotalDocumento.ToString)), _
-                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(DescontoSobreSubtotal.ToString)), _
+                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(SubtotalDocumento.ToString)).PadLeft(14, "0"c), _
+                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(DescontoSobreSubtotal.ToString)).PadLeft(13, "0"c), _
                              IndicadorTipoDescontoSobreSubtotal, _
-                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(AcrescimoSobreSubtotal.ToString)), _
+                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(AcrescimoSobreSubtotal.ToString)).PadLeft(13, "0"c), _
                              IndicadorTipoAcrescimoSobreSubtotal, _
-                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorTotalLiquido.ToString)), _
+                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorTotalLiquido.ToString)).PadLeft(14, "0"c), _
                              IndicadorCancelamento, _
-                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(CancelamentoAcrescimoSubtotal.ToString)), _
+                             Util.Texto.LimparTexto(Util.Texto.FormataPreco(CancelamentoAcrescimoSubtotal.ToString)).PadLeft(13, "0"c), _
                              OrdemAplicacaoDescontoAcrescimo, _
                              NomeAdquirente, _
-                             Util.Texto.LimparTexto(CpfCnpjAdquirente))
+                             Util.Texto.LimparTexto(CpfCnpjAdquirente).PadLeft(14, "0"c))
     End Function
 End Class
 End Namespace

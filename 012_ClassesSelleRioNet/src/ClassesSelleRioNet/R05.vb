@@ -50,17 +50,17 @@ Public Class R05
            NumeroItem, _
            CodigoProduto, _
            Descricao, _
-           Util.Texto.LimparTexto(Util.Texto.FormataPreco(Quantidade.ToString)), _
+           Util.Texto.LimparTexto(Util.Texto.FormataPreco(Quantidade.ToString)).PadLeft(7, "0"c), _
            Unidade, _
-           Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorUnitario.ToString)), _
-           Util.Texto.LimparTexto(Util.Texto.FormataPreco(DescontoSobreItem.ToString)), _
-           Util.Texto.LimparTexto(Util.Texto.FormataPreco(AcrescimoSobreItem.ToString)), _
-           Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorTotalLiquido.ToString)), _
+           Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorUnitario.ToString)).PadLeft(8, "0"c), _
+           Util.Texto.LimparTexto(Util.Texto.FormataPreco(DescontoSobreItem.ToString)).PadLeft(8, "0"c), _
+           Util.Texto.LimparTexto(Util.Texto.FormataPreco(AcrescimoSobreItem.ToString)).PadLeft(8, "0"c), _
+           Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorTotalLiquido.ToString)).PadLeft(14, "0"c), _
            TotalizadorParcial, _
            IndicadorCancelamento, _
-           Util.Texto.LimparTexto(Util.Texto.FormataPreco(QuantidadeCancelada.ToString)), _
-           Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorCancelado.ToString)), _
-           Util.Texto.LimparTexto(Util.Texto.FormataPreco(CancelamentoAcrescimoItem.ToString)), _
+           Util.Texto.LimparTexto(Util.Texto.FormataPreco(QuantidadeCancelada.ToString)).PadLeft(7, "0"c), _
+           Util.Texto.LimparTexto(Util.Texto.FormataPreco(ValorCancelado.ToString)).PadLeft(13, "0"c), _
+           Util.Texto.LimparTexto(Util.Texto.FormataPreco(CancelamentoAcrescimoItem.ToString)).PadLeft(13, "0"c), _
            Iat, _
            Ippt, _
            CasasDecimaisDaQuantidade, _
