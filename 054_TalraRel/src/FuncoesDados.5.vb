@@ -627,9 +627,7 @@ Sair:
                     Return CStr(r)
 
                 Case 7
-                    ' Critical (16) OR Question (32) gives 48, the Exclamation icon, so this shows
-                    ' OK and Cancel with the exclamation icon.
-                    r = MsgBox(Prompt, CType(MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, MsgBoxStyle), Titulo)
+                    r = MsgBox(Prompt, CType(MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical, MsgBoxStyle), Titulo)
                     Return CStr(r)
 
                 Case 8

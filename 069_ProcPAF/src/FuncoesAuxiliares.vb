@@ -589,7 +589,7 @@ Public Module FuncoesAuxiliares
                 ' Yes/No/Cancel with a question icon. Cases 8 and 9 add DefaultButton2 (256) or
                 ' DefaultButton3 (512).
                 Case 6 : MontaMsgBox = MsgBox(Prompt, MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Question, Titulo)
-                Case 7 : MontaMsgBox = MsgBox(Prompt, MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Titulo)
+                Case 7 : MontaMsgBox = MsgBox(Prompt, MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, Titulo)
                 Case 8 : MontaMsgBox = MsgBox(Prompt, MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, Titulo)
                 Case 9 : MontaMsgBox = MsgBox(Prompt, MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton3, Titulo)
             End Select
