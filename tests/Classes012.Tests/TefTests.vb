@@ -27,4 +27,18 @@ Public Class TefTests
         Assert.False(File.Exists("C:/TEF_DIAL/resp/intpos.001"))
     End Sub
 
+    ' a card refused (status 5 in 009-000) whose answer still carries a slip and a message is not
+    ' taken as approved
+    <Fact>
+    Public Sub TefNegadoComComprovanteNaoAprova()
+        Ambiente.Prepara()
+        If Directory.Exists("C:/TEF_DIAL") Then Directory.Delete("C:/TEF_DIAL", True)
+        Directory.CreateDirectory("C:/TEF_DIAL/resp")
+        File.WriteAllText("C:/TEF_DIAL/resp/intpos.001", "000-000 = CRT" & vbCrLf & "001-000 = 12" & vbCrLf & "009-000 = 5" & vbCrLf &
+                          "028-000 = 1" & vbCrLf & "029-001 = TRANSACAO NEGADA" & vbCrLf & "030-000 = TRANSACAO NEGADA" & vbCrLf & "999-999 = 0" & vbCrLf)
+        Dim tef As New ClasseTEF
+        Assert.True(tef.Grava_Tef("GPDiscado"))
+        Assert.False(tef.Verifica_Aprovacao_TEF("GPDiscado"))
+    End Sub
+
 End Class

@@ -71,4 +71,18 @@ Public Class VendaTests
         Assert.Equal("13", CStr(Ambiente.Consulta("SELECT [Mesa Original] FROM [Movimentação] WHERE [Mesa] = 13 AND [Código Produto] = 604").Rows(0)(0)))
     End Sub
 
+    ' the touch contingency screen locks an order number in the counter status and frees it again
+    <Fact>
+    Public Sub PedidoDaContingenciaTouchLiberado()
+        Ambiente.Prepara()
+        Ambiente.Consulta("DELETE FROM [Status Balcao] WHERE [arz Numero] = 4711")
+        Dim cls As New ClasseFuncoesGerais
+        Assert.True(cls.ValidaStatusNumero(Config.ConexaoDados, "4711", "1", "CONTINGÊNCIA TOUCH", False, False))
+        Dim liberou As Boolean
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() liberou = cls.StatusNumeroDelete(Config.ConexaoDados, "4711", "1", "CONTINGÊNCIA TOUCH"))
+        Assert.True(mensagens.Count = 0, String.Join(";", mensagens))
+        Assert.True(liberou)
+        Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [Status Balcao] WHERE [arz Numero] = 4711").Rows.Count)
+    End Sub
+
 End Class
