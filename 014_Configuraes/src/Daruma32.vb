@@ -133,10 +133,10 @@ Module DARUMA32
                 Exit Function
             End If
 
-            Dim str As IO.StreamReader
-            str = New IO.StreamReader(Arquivo, System.Text.Encoding.UTF8)
             Dim infoStr As String
-            infoStr = str.ReadToEnd()
+            Using str As New IO.StreamReader(Arquivo, System.Text.Encoding.UTF8)
+                infoStr = str.ReadToEnd()
+            End Using
 
             Dim arq As IO.StreamWriter
             arq = New IO.StreamWriter(NovoArquivo, False)
@@ -151,9 +151,8 @@ Module DARUMA32
 
             arq.Write(infoStr)
 
-            ' Both files must be closed here, or Kill and Rename cannot touch them.
+            ' Both files must be closed here (the reader already is), or Kill and Rename cannot touch them.
             arq.Close()
-            str.Close()
 
             ' The original is deleted before the rename, so if Rename throws, only
             ' DarumaFrameWork2.xml is left.
