@@ -212,7 +212,7 @@ Public Class FRM_Lista_Produtos
     Private Sub btRestaurar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btRestaurar.Click
         Try
 
-            Carrega_Grade(SelecaoBusca & "," & Texto.banco("", 0, False))
+            Carrega_Grade(SelecaoBusca)
 
         Catch ex As Exception
 
