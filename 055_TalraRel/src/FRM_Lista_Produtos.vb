@@ -274,7 +274,7 @@ Public Class FRM_Lista_Produtos
 
     Private Sub btRestaurar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btRestaurar.Click
         Try
-            Carrega_Grade(SelecaoBusca + "," + Formata_Texto_Dados(""))
+            Carrega_Grade(SelecaoBusca)
         Catch ex As Exception
         End Try
     End Sub
