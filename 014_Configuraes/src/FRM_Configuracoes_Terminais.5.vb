@@ -18,7 +18,7 @@ Partial Public Class FRM_Configuracoes_Terminais
             If UCase(CbNome.Text) <> UCase(Config.ConsultaNomePC()) Then
                 MsgBox("Não é possível configurar serial de outro computador !", MsgBoxStyle.Exclamation, Config.paf_nome)
             Else
-                If CbAuxiliarPorta.Text <> "" Then
+                If CbPadraoPorta.Text <> "" Then
                     Dim mensagemTeste As String = CbPadraoPorta.Text
                 End If
             End If
