@@ -48,4 +48,23 @@ Public Class SetoresTests
         Ambiente.Consulta("DELETE FROM [Terminal IP] WHERE [Terminal] = 714")
     End Sub
 
+    ' Closing the screen while the quick search shows one terminal writes every terminal to 485IP.INI
+    <Fact>
+    Public Sub ArquivoDosTerminaisComTodosAoFechar()
+        Ambiente.Consulta("DELETE FROM [Terminal IP] WHERE [Terminal] IN (714, 715); " &
+                          "INSERT INTO [Terminal IP] ([Terminal], [IP]) VALUES (714, '127.0.0.14'), (715, '127.0.0.15')")
+        IO.Directory.CreateDirectory("C:/Ms/MisterChefNet/Uteis/Terminais/TCP")
+        Dim todos = Ambiente.Consulta("SELECT [Terminal] FROM [Terminal IP]").Rows.Count
+        Using f As New FRM_Cadastro_IPS_Gradual With {.Inserir = True, .Gravar = True, .Excluir = True}
+            Tela.Respondendo("OK", Sub()
+                                       f.Show()
+                                       CType(Tela.Campo(f, "txtBuscaRapida"), Control).Text = "127.0.0.14"
+                                       Tela.Chama(f, "FiltraGrade")
+                                       f.AtualizarArquivoTCPIP()
+                                   End Sub)
+        End Using
+        Assert.Equal(CStr(todos), Config.LeDadoArquivoIni("Config", "Numterm", "", "c:\ms\misterchefnet\Uteis\Terminais\TCP\485IP.INI"))
+        Ambiente.Consulta("DELETE FROM [Terminal IP] WHERE [Terminal] IN (714, 715)")
+    End Sub
+
 End Class
