@@ -54,4 +54,19 @@ Public Class TerminaisTests
         End Try
     End Sub
 
+    ' The product on the terminal's key E goes to the E button when the shortcuts are copied
+    <Fact>
+    Public Sub AtalhoDaTeclaECopiado()
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 714015; " &
+                          "INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Loja], [Tecla Terminal]) VALUES (714015, 'PRODUTO E', " & ClasseFuncoesGerais.ConfigLoja & ", 'E')")
+        Dim f = Abre()
+        Try
+            Tela.Respondendo("OK", Sub() Tela.Chama(f, "Btn_MenuCopiaAtalhos_ItemClick", Nothing, Nothing))
+            Assert.Equal("714015", CStr(CType(Tela.Campo(f, "btnE"), Control).Tag))
+        Finally
+            f.Dispose()
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 714015")
+        End Try
+    End Sub
+
 End Class
