@@ -31,4 +31,14 @@ Public Class ProdutosTests
         End Try
     End Sub
 
+    ' The restore button reloads the subgroup list
+    <Fact>
+    Public Sub RestaurarRecarregaSubgrupos()
+        Using f As New FRM_Lista_Produtos With {.IndiceBusca = 0, .TipoBusca = "Cardápio", .ProdutosInsumos = False}
+            Tela.Respondendo("OK", Sub() f.Show())
+            Dim mensagens = Tela.Respondendo("OK", Sub() Tela.Chama(f, "btRestaurar_Click", f, EventArgs.Empty))
+            Assert.DoesNotContain(mensagens, Function(m) m.Contains("Erro ao carregar"))
+        End Using
+    End Sub
+
 End Class
