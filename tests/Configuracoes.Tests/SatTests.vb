@@ -38,4 +38,25 @@ Public Class SatTests
         End Try
     End Sub
 
+    ' The network settings sent to the device: the second DNS is not written as the proxy port
+    <Fact>
+    Public Sub RedeDoSatSemDnsComoPortaDoProxy()
+        Ambiente.Consulta("UPDATE [ConfiguracoesSat] SET [lanDNS2] = '8.8.4.4'")
+        IO.Directory.CreateDirectory("C:/Ms/Misterchefnet/SAT")
+        Dim f As FRM_Configuracoes_SAT = Nothing
+        Try
+            Tela.Respondendo("OK", Sub()
+                                       f = New FRM_Configuracoes_SAT(CType(Tela.DoModulo("ComCLS"), ClassesMisterChefNet.ClasseFuncoesGerais))
+                                       f.Show()
+                                   End Sub)
+            Dim mensagens = Tela.Respondendo("OK", Sub() Tela.Chama(f, "GerarXMLConfiguracaoRede"))
+            Dim xml = IO.File.ReadAllText("C:/Ms/Misterchefnet/SAT/ConfiguracaoRede.xml")
+            Assert.True(xml.Contains("<lanDNS2>8.8.4.4</lanDNS2>"), String.Join(" / ", mensagens))
+            Assert.DoesNotContain("<proxy_porta>8.8.4.4", xml)
+        Finally
+            If f IsNot Nothing Then f.Dispose()
+            Ambiente.Consulta("UPDATE [ConfiguracoesSat] SET [lanDNS2] = NULL")
+        End Try
+    End Sub
+
 End Class
