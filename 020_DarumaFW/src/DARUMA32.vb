@@ -160,8 +160,8 @@ Module DARUMA32
         Dim mGeralpath As String
         Dim mGeralpath2 As String
 
-        Dim MyFile As StreamReader
-        Dim outFile As StreamWriter
+        Dim MyFile As StreamReader = Nothing
+        Dim outFile As StreamWriter = Nothing
         Dim myText As String
 
         Try
@@ -210,6 +210,11 @@ Module DARUMA32
             mRet = False
 
             MsgBox("Erro ao gravar parametros no XML" & vbCrLf & ex.Message & vbCrLf, MsgBoxStyle.Exclamation, Nothing)
+
+        Finally
+
+            If outFile IsNot Nothing Then outFile.Close()
+            If MyFile IsNot Nothing Then MyFile.Close()
 
         End Try
 
