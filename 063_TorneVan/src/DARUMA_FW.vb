@@ -121,12 +121,12 @@ Module DARUMA_FW
     End Function
 
     Public Function DarumaFW_GravaParametroXML(ByRef pErro As String) As Boolean
+        Dim sr As System.IO.StreamReader = Nothing
+        Dim sw As System.IO.StreamWriter = Nothing
         Try
             'Altera os parâmetros do arquivo DarumaFrameWork.xml
             DarumaFW_GravaParametroXML = False
             Dim Diret, arqIniFile, arqIniFile2 As String
-            Dim sr As System.IO.StreamReader
-            Dim sw As System.IO.StreamWriter
             Diret = System.Environment.SystemDirectory
             arqIniFile = Diret + "\DarumaFrameWork.xml"
             arqIniFile2 = Diret + "\DarumaFrameWork2.xml"
@@ -162,6 +162,9 @@ Module DARUMA_FW
             DarumaFW_GravaParametroXML = False
             MsgBox("Erro ao gravar parametros no XML" & vbCrLf _
                 & ex.Message & vbCrLf, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Nothing)
+        Finally
+            If sw IsNot Nothing Then sw.Close()
+            If sr IsNot Nothing Then sr.Close()
         End Try
 
     End Function
