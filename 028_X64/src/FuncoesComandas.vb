@@ -1018,6 +1018,7 @@ Module FuncoesComandas
         End If
         '**********************************ROTINA DE BLOQUEIO CONTA FECHADA **********************************************************
         If ComCLS.ValidaNumeroFechado(Configuracoes.Config.ConexaoDados, Mesa) Then
+            CancelaTudo(Terminal, 0)
             MensagemErro = "Conta Fechada ! "
             EnviaInputTerminal(Terminal, MensagemErro, ComCLS.FrmVenda & ":" & Mesa)
             Exit Function
@@ -1039,6 +1040,9 @@ Module FuncoesComandas
 
         If ComCLS.ProcuraCampos1("Setor", Configuracoes.Config.ConexaoMDB, "Exec Coletores_Select " & Util.Conversoes.Formata_Numerico_Dados(Terminal) & ",''") = False Then
             Solicita_Conta = False
+            CancelaTudo(Terminal, 0)
+            MensagemErro = "ERRO SETOR !"
+            EnviaInputTerminal(Terminal, MensagemErro, ComCLS.FrmVenda & ":" & Mesa)
             Exit Function
         End If
         ComCLS.MENSAGEM_ERRO = Nullo
@@ -1052,6 +1056,8 @@ Module FuncoesComandas
         Else
             If UsarECF.ValidaGECF(False, False) = False Then
                 ComCLS.MENSAGEM_ERRO = "G-ECF Inativo ! "
+                CancelaTudo(Terminal, 0)
+                EnviaInputTerminal(Terminal, ComCLS.MENSAGEM_ERRO, ComCLS.FrmVenda & ":" & Mesa)
                 Exit Function
             End If
             DiffSelecionado = True
@@ -1464,13 +1470,13 @@ Module FuncoesComandas
             End If
 
             Radio1 &= Chr(Funcoesx64.p_plus(i) And &HFF) 'LSB
-            Radio1 &= Chr(CShort(Funcoesx64.p_plus(i) And &HFFFFFF00) / &HFF)
-            Radio1 &= Chr(CShort(Funcoesx64.p_plus(i) And &HFF0000) / -1)
-            Radio1 &= Chr(CShort(Funcoesx64.p_plus(i) And &HFF000000) / &HFFFFFF)
+            Radio1 &= Chr(CInt((CLng(Funcoesx64.p_plus(i)) >> 8) And &HFF))
+            Radio1 &= Chr(CInt((CLng(Funcoesx64.p_plus(i)) >> 16) And &HFF))
+            Radio1 &= Chr(CInt((CLng(Funcoesx64.p_plus(i)) >> 24) And &HFF))
             Radio2 &= Chr(Funcoesx64.p_qtds(i) And &HFF) 'LSB
-            Radio2 &= Chr(CShort(Funcoesx64.p_qtds(i) And &HFFFFFF00) / &HFF)
-            Radio2 &= Chr(CShort(Funcoesx64.p_qtds(i) And &HFF0000) / -1)
-            Radio2 &= Chr(CShort(Funcoesx64.p_qtds(i) And &HFF000000) / &HFFFFFF)
+            Radio2 &= Chr(CInt((CLng(Funcoesx64.p_qtds(i)) >> 8) And &HFF))
+            Radio2 &= Chr(CInt((CLng(Funcoesx64.p_qtds(i)) >> 16) And &HFF))
+            Radio2 &= Chr(CInt((CLng(Funcoesx64.p_qtds(i)) >> 24) And &HFF))
         Next
         radio_send_list4_total(CInt(Terminal), Controle, Mesa, 0, 0, 0, Radio1, Radio2, "", "", 567891)
     End Sub
