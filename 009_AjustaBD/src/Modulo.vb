@@ -532,6 +532,7 @@ Module Modulo
     ''' </summary>
     Function ZipaArquivo(ByVal Controle As Object, ByVal CaminhoZIP As String, ByVal NomeArquivoZip As String, ByVal Caminho As String, ByVal NomeArquivo As String, ByVal Senha As String) As Boolean
         Dim ret As Boolean = False
+        Dim Aberto As Boolean = False
         Try
             If File.Exists(CaminhoZIP & NomeArquivoZip) = True Then
                 File.Delete(CaminhoZIP & NomeArquivoZip)
@@ -540,14 +541,22 @@ Module Modulo
             If File.Exists(Caminho & NomeArquivo) = True Then
                 Controle.Password = Senha
                 Controle.CreateZip(CaminhoZIP & NomeArquivoZip, "")
+                Aberto = True
                 Controle.PreservePaths = False
                 Controle.BasePath = ""
                 Controle.AddFile(Caminho & NomeArquivo, "")
                 Controle.Close()
+                Aberto = False
             End If
             ret = True
         Catch ex As Exception
             ComCls.cErro.GravaLogErro(ex, Nothing, "", True)
+            If Aberto Then
+                Try
+                    Controle.Close()
+                Catch
+                End Try
+            End If
         End Try
         Return ret
     End Function

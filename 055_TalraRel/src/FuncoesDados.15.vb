@@ -744,6 +744,7 @@ Partial Module FuncoesDados
     Public Function ZipaArquivo(ByVal Controle As Object, ByVal CaminhoZIP As String, ByVal NomeArquivoZip As String, ByVal Caminho As String, ByVal NomeArquivo As String, ByVal Senha As String) As Boolean
 
         ZipaArquivo = False
+        Dim Aberto As Boolean = False
         UsarCLS.RotinaErro = "ZipaArquivo"
         Try
 
@@ -764,10 +765,12 @@ Partial Module FuncoesDados
             With Controle
                 .Password = Senha
                 .CreateZip(CaminhoZIP & NomeArquivoZip, "")
+                Aberto = True
                 .PreservePaths = False
                 .BasePath = ""
                 .AddFile(Caminho & NomeArquivo, "")
                 .Close()
+                Aberto = False
             End With
 
             ZipaArquivo = True
@@ -775,6 +778,12 @@ Partial Module FuncoesDados
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
+            If Aberto Then
+                Try
+                    Controle.Close()
+                Catch
+                End Try
+            End If
         End Try
 
     End Function

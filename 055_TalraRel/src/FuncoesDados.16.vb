@@ -35,6 +35,7 @@ Partial Module FuncoesDados
 
     Public Function ZipExtrairArquivo(ByVal Controle As Object, ByVal CaminhoZIP As String, ByVal NomeArquivoZip As String, ByVal Caminho As String, ByVal NomeArquivo As String, ByVal Senha As String) As Boolean
         ZipExtrairArquivo = False
+        Dim Aberto As Boolean = False
         Try
             ' Paths are joined by plain concatenation, so CaminhoZIP and Caminho must end with a
             ' directory separator.
@@ -51,16 +52,24 @@ Partial Module FuncoesDados
             ' archive is opened.
             Controle.Password = Senha
             Call Controle.OpenZip(CaminhoZIP & NomeArquivoZip)
+            Aberto = True
             ' With paths not preserved, the file lands directly in Caminho, whatever folder it had
             ' inside the archive.
             Controle.PreservePaths = False
             Controle.BasePath = Caminho
             Controle.ExtractFile(NomeArquivo)
             Controle.Close()
+            Aberto = False
             ZipExtrairArquivo = True
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
+            If Aberto Then
+                Try
+                    Controle.Close()
+                Catch
+                End Try
+            End If
         End Try
     End Function
 
