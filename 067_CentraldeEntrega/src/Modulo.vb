@@ -285,6 +285,7 @@ Module Modulo
             resp = False
             Return resp
         Finally
+            If webresp IsNot Nothing Then webresp.Close()
             webresp = Nothing
         End Try
     End Function
