@@ -36,6 +36,15 @@ Public Class TextoNumericoTests
         End Using
     End Sub
 
+    ' A Data box without AutoCompletar holding more than ten characters that are no date (a
+    ' digit typed twice) is refused, not thrown from
+    <Fact>
+    Public Sub DataLongaInvalidaRecusada()
+        Using t As New Controles.TextoNumerico With {.Formatacao = Controles.TextoNumerico.TipoFormatacao.Data, .AutoCompletar = Controles.TextoNumerico.SimNao.Não, .Text = "31/12/20266"}
+            Assert.False(t.ValidaDados(False))
+        End Using
+    End Sub
+
     ''' <summary>Names the forms' designer code sets act as the members they name.</summary>
     <Fact>
     Public Sub NomesDoDesignerValemOQueDizem()
