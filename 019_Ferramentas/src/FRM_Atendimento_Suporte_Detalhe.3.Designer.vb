@@ -6,6 +6,7 @@ Partial Class FRM_Atendimento_Suporte_Detalhe
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
         Dim StyleFormatCondition11 As DevExpress.XtraGrid.StyleFormatCondition = New DevExpress.XtraGrid.StyleFormatCondition
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Atendimento_Suporte_Detalhe))
         Me.Panel1 = New System.Windows.Forms.Panel
@@ -102,8 +103,8 @@ Partial Class FRM_Atendimento_Suporte_Detalhe
         Me.btnMenuCarregaMaiorInformacao = New DevExpress.XtraBars.BarButtonItem
         Me.btnMenuSolucionaProblema = New DevExpress.XtraBars.BarButtonItem
         Me.btnFim = New DevExpress.XtraBars.BarButtonItem
-        Me.imlMenu = New System.Windows.Forms.ImageList
-        Me.bmrMenu = New DevExpress.XtraBars.BarManager
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
         Me.BarDockControl2 = New DevExpress.XtraBars.BarDockControl
         Me.BarDockControl3 = New DevExpress.XtraBars.BarDockControl
         Me.BarDockControl4 = New DevExpress.XtraBars.BarDockControl
@@ -112,7 +113,7 @@ Partial Class FRM_Atendimento_Suporte_Detalhe
         Me.PbMenuRelatórios_Crescimento_Anual = New DevExpress.XtraBars.BarButtonItem
         Me.PbMenuRelatórios_Lucro_Promocional = New DevExpress.XtraBars.BarButtonItem
         Me.PbMenuRelatórios_Listagem_inventário = New DevExpress.XtraBars.BarButtonItem
-        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
         Me.lblBarraTempo = New System.Windows.Forms.Label
         Me.BarButtonItem1 = New DevExpress.XtraBars.BarButtonItem
         Me.Panel1.SuspendLayout()
