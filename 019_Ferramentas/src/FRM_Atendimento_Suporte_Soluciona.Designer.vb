@@ -18,6 +18,7 @@ Partial Class FRM_Atendimento_Suporte_Soluciona
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Atendimento_Suporte_Soluciona))
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
@@ -84,13 +85,13 @@ Partial Class FRM_Atendimento_Suporte_Soluciona
         Me.cboOperacoes = New DevExpress.XtraBars.BarSubItem
         Me.btnSolucao = New DevExpress.XtraBars.BarButtonItem
         Me.btnFim = New DevExpress.XtraBars.BarButtonItem
-        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel
-        Me.bmrMenu = New DevExpress.XtraBars.BarManager
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
         Me.BarDockControl26 = New DevExpress.XtraBars.BarDockControl
         Me.BarDockControl27 = New DevExpress.XtraBars.BarDockControl
         Me.BarDockControl28 = New DevExpress.XtraBars.BarDockControl
         Me.BarDockControl30 = New DevExpress.XtraBars.BarDockControl
-        Me.imlMenu = New System.Windows.Forms.ImageList
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
         Me.Panel1.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
