@@ -73,10 +73,12 @@ Public Class FRM_Periodo
                     txtData2.SelectionStart = txtData2.Text.Length
                 Else
                     If txtData1.Text <> "" And txtData2.Text <> "" Then
-                        ' CDate parses with the current culture and throws on text it cannot read;
-                        ' the empty Catch swallows that, so the dialog stays open and nothing is
-                        ' stored.
-                        If CDate(txtData1.Text) > CDate(txtData2.Text) Then
+                        ' Text that is not a valid date shows a message and the dialog stays
+                        ' open.
+                        If Not IsDate(txtData1.Text) Or Not IsDate(txtData2.Text) Then
+                            MontaMsgBox("Data invalida !", 2, UsarCLS.paf_nome)
+                            LimpaeFoco(txtData1, False)
+                        ElseIf CDate(txtData1.Text) > CDate(txtData2.Text) Then
                             MontaMsgBox("Data inicial superior a final !", 2, UsarCLS.paf_nome)
                             LimpaeFoco(txtData1, False)
                         Else
