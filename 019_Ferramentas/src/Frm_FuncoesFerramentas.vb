@@ -23,6 +23,7 @@ Module Frm_FuncoesFerramentas
     Public arzAtendimentoFuncao As String
     Public AtivarCorte As Boolean
     Dim ScriptCommand As String
+    Private ArquivoBaixado As Boolean
 
     Private Declare Function InternetCloseHandle Lib "wininet.dll" (ByVal hInet As Integer) As Short
     Private Declare Function InternetConnect Lib "wininet.dll" Alias "InternetConnectA" (ByVal hInternetSession As Integer, ByVal sServerName As String, ByVal nServerPort As Short, ByVal sUserName As String, ByVal sPassword As String, ByVal lService As Integer, ByVal lFlags As Integer, ByVal lContext As Integer) As Integer
@@ -176,11 +177,11 @@ Module Frm_FuncoesFerramentas
                 Case 5 'Sim/Não foco no Não escolhido
                     Return MsgBox(PromptMsg, vbQuestion + vbYesNo + vbDefaultButton2, TituloMsg)
                 Case 6 'Cancela/Tenta/Ignora
-                    Return MsgBox(PromptMsg, vbAbortRetryIgnore + vbQuestion + vbOKCancel, TituloMsg)
+                    Return MsgBox(PromptMsg, vbAbortRetryIgnore + vbQuestion, TituloMsg)
                 Case 7  'OK/Cancel
                     Return MsgBox(PromptMsg, vbOKCancel + vbCritical + vbQuestion, TituloMsg)
                 Case 8 'Cancela/Tenta/Ignora foco no ignora 
-                    Return MsgBox(PromptMsg, vbAbortRetryIgnore + vbOKCancel + vbQuestion + vbDefaultButton3, TituloMsg)
+                    Return MsgBox(PromptMsg, vbAbortRetryIgnore + vbQuestion + vbDefaultButton3, TituloMsg)
             End Select
         Catch EX As Exception
             Call ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(EX.Message, True)
@@ -220,10 +221,11 @@ Module Frm_FuncoesFerramentas
         DownloadFileFTP = False
         Try
             If arqDelete = True Then
-                ' Repeats the one-file download while SiteDownloadGenerico returns True. Each pass
-                ' opens a new FTP session and handles at most one matching file.
+                ' Repeats the one-file download while SiteDownloadGenerico returns True after
+                ' transferring a file. Each pass opens a new FTP session and handles at most one
+                ' matching file.
                 Do
-                Loop While SiteDownloadGenerico(ftpSite, ftpUsuario, ftpSenha, arqDiretorio, arqCaminho, arqExtension, arqDelete)
+                Loop While SiteDownloadGenerico(ftpSite, ftpUsuario, ftpSenha, arqDiretorio, arqCaminho, arqExtension, arqDelete) AndAlso ArquivoBaixado
             Else
                 If SiteDownloadGenerico(ftpSite, ftpUsuario, ftpSenha, arqDiretorio, arqCaminho, arqExtension, arqDelete) = False Then
                     DownloadFileFTP = False
@@ -251,12 +253,14 @@ Module Frm_FuncoesFerramentas
         Dim NomeArquivo As String
         Dim sOrgPath As String
         SiteDownloadGenerico = False
+        ArquivoBaixado = False
         Try
             hOpen = InternetOpen("API-Guide sample program", INTERNET_OPEN_TYPE_PRECONFIG, vbNullString, vbNullString, 0)
             ' PassiveConnection is a constant True, so every session is opened with
             ' INTERNET_FLAG_PASSIVE.
             hConnection = InternetConnect(hOpen, Site, INTERNET_DEFAULT_FTP_PORT, Usuario, Password, INTERNET_SERVICE_FTP, IIf(PassiveConnection, INTERNET_FLAG_PASSIVE, 0), 0)
             If hConnection = 0 Then
+                InternetCloseHandle(hOpen)
                 SiteDownloadGenerico = False
                 Exit Function
             End If
@@ -265,6 +269,7 @@ Module Frm_FuncoesFerramentas
             sOrgPath = New String(Chr(0), MAX_PATH)
             FtpGetCurrentDirectory(hConnection, sOrgPath, Len(sOrgPath))
             sOrgPath = SeparaNomeDiretorio(sOrgPath)
+            If sOrgPath <> "" AndAlso Not sOrgPath.EndsWith("/") Then sOrgPath &= "/"
             ' The same directory change is tried a second time before the pass gives up and closes
             ' both handles.
             If FtpSetCurrentDirectory(hConnection, sOrgPath & "database/" & Diretorio) = False Then
@@ -312,6 +317,7 @@ Module Frm_FuncoesFerramentas
                     SiteDownloadGenerico = False
                     Exit Function
                 End If
+                ArquivoBaixado = True
             End If
             InternetCloseHandle(hConnection)
             InternetCloseHandle(hOpen)
@@ -775,7 +781,7 @@ Module Frm_FuncoesFerramentas
                 End If
                 ProcuraCampo1 = True
             Else
-                Dim Conexao1 As New SqlConnection(Conexao)
+                Using Conexao1 As New SqlConnection(Conexao)
                 Dim Comando1 As SqlCommand
                 Comando1 = New SqlCommand(Consulta, Conexao1)
                 Dim reader1 As SqlDataReader
@@ -793,6 +799,7 @@ Module Frm_FuncoesFerramentas
                     End If
                 End If
                 ProcuraCampo1 = True
+                End Using
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -1063,7 +1070,7 @@ Module Frm_FuncoesFerramentas
                     End If
                 End If
             Else
-                Dim Conexao1 As New SqlConnection(Conexao)
+                Using Conexao1 As New SqlConnection(Conexao)
                 Dim Comando1 As SqlCommand
                 Comando1 = New SqlCommand(Consulta, Conexao1)
                 Dim reader1 As SqlDataReader
@@ -1083,6 +1090,7 @@ Module Frm_FuncoesFerramentas
                     End If
                 End If
                 Conexao1.Close()
+                End Using
             End If
             ProcuraCampoBD2 = True
         Catch ex As Exception
