@@ -253,6 +253,7 @@ Partial Public Class Frm_Ferramentas
         Try
             UsarECF.AlteraHoraVeraoECF("BEMATECH", Config.Config_Perifericos_PortaECF, True)
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Ferramentas.net")
         End Try
     End Sub
 
@@ -260,6 +261,7 @@ Partial Public Class Frm_Ferramentas
         Try
             UsarECF.AlteraHoraVeraoECF("DARUMA", Config.Config_Perifericos_PortaECF, True)
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Ferramentas.net")
         End Try
     End Sub
 
