@@ -1915,6 +1915,7 @@ CREATE TABLE [ConfiguracoesSat] (
 [lanMask] varchar(100) NULL,
 [proxy] varchar(100) NULL,
 [proxy_ip] varchar(100) NULL,
+[proxy_porta] varchar(100) NULL,
 [proxy_senha] varchar(100) NULL,
 [proxy_user] varchar(100) NULL,
 [seg] varchar(100) NULL,
