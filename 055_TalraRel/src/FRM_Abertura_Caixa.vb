@@ -14,6 +14,7 @@ Public Class FRM_Abertura_Caixa
     ''' register's row in place.
     ''' </summary>
     Dim arzControle As Boolean = False
+    Dim frmFechando As Boolean = False
 
     Public Sub New()
         MyBase.New()
@@ -416,7 +417,7 @@ Public Class FRM_Abertura_Caixa
             End If
         Catch ex As Exception
         Finally
-            Timer2.Enabled = True
+            If frmFechando = False Then Timer2.Enabled = True
         End Try
     End Sub
 
@@ -444,6 +445,7 @@ Public Class FRM_Abertura_Caixa
     ''' </summary>
     Private Sub FRM_Abertura_Caixa_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
+            frmFechando = True
             Timer2.Enabled = False
             If arzControle = True Then
                 FrmControle(ConexaoDadosLocal, True)
