@@ -409,8 +409,8 @@ Saida:
                     Exit Sub
                 End If
 
-                txtCodigoProduto.Text = ArmazenaCodigoCardapio
-                BuscaProduto(txtCodigoProduto.Text, True)
+                txtCodigoComposto.Text = ArmazenaCodigoCardapio
+                BuscaProduto(txtCodigoComposto.Text, True)
 
                 e.Handled = False
                 Exit Sub
