@@ -678,7 +678,7 @@ Segue2:
             MsgBox("Adicionais copiados !", 64, UsarCLS.paf_nome)
             FrmEvento()
 
-            GoTo Segue3
+            GoTo Segue4
 
 Segue4:
 
