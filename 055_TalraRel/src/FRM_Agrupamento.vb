@@ -34,6 +34,7 @@ Partial Class FRM_Agrupamento
 
     Private Sub FRM_Agrupamento_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Not PageLoad() Then
+            PodeFechar = True
             Me.Close()
             Exit Sub
         End If
