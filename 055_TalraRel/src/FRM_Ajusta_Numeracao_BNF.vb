@@ -444,6 +444,8 @@ Public Class FRM_Ajusta_Numeracao_BNF
 
             FinalizaBNF = True
         Catch ex As Exception
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Function
 
