@@ -229,7 +229,10 @@ Public Class FRM_Almoxarifado_Ajusta_Composicao
                 ' Only rows that are themselves composite and not yet processed pass their
                 ' quantity down to their own compositions.
                 If GridView1.GetRowCellValue(Indice, "Composto") = True And GridView1.GetRowCellValue(Indice, "Processado") = False Then
-                    AtualizaQuantidade(GridView1.GetRowCellDisplayText(Indice, "Código Produto"), CDbl2(UsarCLS.Retorno1), GridView1.GetRowCellDisplayText(Indice, "Guid"))
+                    If AtualizaQuantidade(GridView1.GetRowCellDisplayText(Indice, "Código Produto"), CDbl2(UsarCLS.Retorno1), GridView1.GetRowCellDisplayText(Indice, "Guid")) = False Then
+                        Finaliza = False
+                        Exit Function
+                    End If
                 End If
 
             Next
