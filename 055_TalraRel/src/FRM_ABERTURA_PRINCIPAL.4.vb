@@ -344,6 +344,7 @@ Partial Public Class FRM_Abertura_Principal
             UsarCLS.paf_md5 = Replace(UsarCLS.paf_md5, Chr(0), "")
             UsarCLS.paf_md5 = Replace(UsarCLS.paf_md5, Chr(13), "")
             UsarCLS.paf_md5 = Replace(UsarCLS.paf_md5, Chr(10), "")
+            md5 = True
         Catch ex As Exception
         End Try
     End Function
