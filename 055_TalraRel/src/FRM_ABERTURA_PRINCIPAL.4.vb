@@ -356,7 +356,7 @@ Partial Public Class FRM_Abertura_Principal
     Private Sub PbMenuTrocaOperador_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuTrocaOperador.Click
         Try
             ' The footer is refreshed only when the password screen returns True. Any exception
-            ' during the switch is discarded without a message.
+            ' during the switch is shown.
             If TelaPassword(True, "ABERTURA DO SISTEMA", "Visualizar", True) = True Then
                 Me.PbRodape.Text = "Operador: " & UsarCLS.ConfigUsuarioNome
 
@@ -365,6 +365,7 @@ Partial Public Class FRM_Abertura_Principal
                 Exit Sub
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
