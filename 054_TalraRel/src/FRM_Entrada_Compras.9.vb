@@ -163,7 +163,7 @@ Partial Public Class FRM_Entrada_Compras
                 ' There is no timeout. This returns only when the stored status leaves 1, polling
                 ' once per second, and messages are pumped only once, before the loop.
                 While statusInventario = 1
-                    UltimoDataInventarioSPED()
+                    If UltimoDataInventarioSPED() = Nothing Then Exit While
                     Thread.Sleep(1000)
                 End While
                 Me.lblAguarde2.Visible = False

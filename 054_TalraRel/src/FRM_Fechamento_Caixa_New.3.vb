@@ -449,7 +449,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
                     ' timeout. It leaves only when the status becomes something other than 1,
                     ' so a failed run's status 2 ends the wait.
                     While statusInventario = 1
-                        UltimoDataInventarioSPED()
+                        If UltimoDataInventarioSPED() = Nothing Then Exit While
                         System.Threading.Thread.Sleep(1000)
                     End While
 

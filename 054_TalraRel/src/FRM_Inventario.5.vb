@@ -218,7 +218,7 @@ NomeInventario:
                 ' Polls once per second on the form's thread, while the status stays 1; a failed
                 ' run's status 2 ends the wait.
                 While statusInventario = 1
-                    UltimoDataInventarioSPED()
+                    If UltimoDataInventarioSPED() = Nothing Then Exit While
                     System.Threading.Thread.Sleep(1000)
                 End While
                 lblAguarde.Visible = False

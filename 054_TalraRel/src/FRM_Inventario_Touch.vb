@@ -223,7 +223,7 @@ Public Class FRM_Inventario_Touch
                     ' Waits while the status is 1, reading it again from the table once a
                     ' second. The form stays blocked during the wait.
                     While statusInventario = 1
-                        UltimoDataInventarioSPED()
+                        If UltimoDataInventarioSPED() = Nothing Then Exit While
                         Threading.Thread.Sleep(1000)
                     End While
 

@@ -512,7 +512,7 @@ Partial Public Class FRM_Producao_Compostos
                     ' second. The label is shown by the DoEvents above, before the loop starts.
                     Do While Me.statusInventario = 1
 
-                        UltimoDataInventarioSPED()
+                        If UltimoDataInventarioSPED() = Nothing Then Exit Do
 
                         Threading.Thread.Sleep(1000)
 

@@ -93,7 +93,7 @@ Partial Public Class FRM_Saida_Almoxarifado
                         ' Status 2 ends the loop as well, so it runs only while the stored
                         ' status stays 1.
                         While (statusInventario = 1)
-                            UltimoDataInventarioSPED()
+                            If UltimoDataInventarioSPED() = Nothing Then Exit While
                             Threading.Thread.Sleep(1000)
                         End While
                         Me.lblAguarde.Visible = False

@@ -89,7 +89,7 @@ Partial Public Class FRM_Transferencia_Estoques
                     lblAguarde.Visible = True
                     Application.DoEvents()
                     While statusInventario = 1
-                        UltimoDataInventarioSPED()
+                        If UltimoDataInventarioSPED() = Nothing Then Exit While
                         Threading.Thread.Sleep(1000)
                     End While
                     lblAguarde.Visible = False

@@ -57,7 +57,7 @@ Partial Public Class FRM_Transferencia_Estoques_Lojas
                     ' re-reading it once a second; the form's thread is blocked for the whole
                     ' wait, so the label and cursor set above are the only feedback.
                     Do While statusInventario = 1
-                        UltimoDataInventarioSPED()
+                        If UltimoDataInventarioSPED() = Nothing Then Exit Do
                         Threading.Thread.Sleep(1000)
                     Loop
 

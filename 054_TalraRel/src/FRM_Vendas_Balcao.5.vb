@@ -460,7 +460,7 @@ cancelaECF:
                         ' terminal leaves status 1. The wait label only shows because of the
                         ' DoEvents call before the loop.
                         While (statusInventario = 1)
-                            UltimoDataInventarioSPED()
+                            If UltimoDataInventarioSPED() = Nothing Then Exit While
                             System.Threading.Thread.Sleep(1000)
                         End While
                         lblAguarde2.Visible = False

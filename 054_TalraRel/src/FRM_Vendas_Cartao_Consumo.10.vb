@@ -67,7 +67,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                     ' polls, so the form does not repaint until the inventory leaves the running
                     ' state.
                     While statusInventario = 1
-                        UltimoDataInventarioSPED()
+                        If UltimoDataInventarioSPED() = Nothing Then Exit While
                         System.Threading.Thread.Sleep(1000)
                     End While
                     lblAguarde2.Visible = False

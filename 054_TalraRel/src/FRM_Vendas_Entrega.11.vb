@@ -484,7 +484,7 @@ Partial Public Class FRM_Vendas_Entrega
                     ' becomes other than 1. The screen is repainted only by the single
                     ' DoEvents above.
                     While statusInventario = 1
-                        UltimoDataInventarioSPED()
+                        If UltimoDataInventarioSPED() = Nothing Then Exit While
                         Sleep(1000)
                     End While
 

@@ -85,7 +85,7 @@ Partial Public Class Frm_Balcao_Touch
                 ' Polls once per second on the UI thread and leaves only when the reread status is
                 ' not 1, so a status 2 left by a failed run also ends the wait.
                 While statusInventario = 1
-                    UltimoDataInventarioSPED()
+                    If UltimoDataInventarioSPED() = Nothing Then Exit While
                     Threading.Thread.Sleep(1000)
                 End While
                 lblAguarde2.Visible = False
