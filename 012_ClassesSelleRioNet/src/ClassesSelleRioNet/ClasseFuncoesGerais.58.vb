@@ -124,6 +124,7 @@ Partial Public Class ClasseFuncoesGerais
                     ' the wait once the status is no longer 1; a failed run (status 2) is resumed.
                     While statusInventario = 1
                         DataUltimoInventarioSPED = UltimoDataInventarioSPED(statusInventario)
+                        If DataUltimoInventarioSPED = Nothing Then Exit While
                         Threading.Thread.Sleep(1000)
                     End While
                     If statusInventario = 2 Then Return VerificaInventarioSPED()
