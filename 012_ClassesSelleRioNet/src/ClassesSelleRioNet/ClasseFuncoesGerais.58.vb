@@ -197,9 +197,8 @@ Partial Public Class ClasseFuncoesGerais
             End If
 
 
-            ' Rows(0) assumes the table has a row. With none, the error is logged and
-            ' DateTime.MinValue is returned, which is already earlier than Now.
-            If Not IsDBNull(ds.Tables(0).Rows(0)("hora_inicio_inventario_SPED")) Then
+            ' With no row, or a null hour, 08:00 is used.
+            If ds.Tables(0).Rows.Count > 0 AndAlso Not IsDBNull(ds.Tables(0).Rows(0)("hora_inicio_inventario_SPED")) Then
                 RetornaHorarioInventarioSPED = Convert.ToDateTime(ds.Tables(0).Rows(0)("hora_inicio_inventario_SPED"))
             Else
                 ' A time-only string converts to today's date at 08:00, so the caller can compare
