@@ -206,6 +206,23 @@ Public Class CadastrosTests
         Assert.Equal("12345-6", CStr(linha.Rows(0)("Conta Corrente")))
     End Sub
 
+    ' Cadastros ▸ Contas Financeiras: a Santander direct-debit account whose check digit is 0 is accepted
+    <Fact>
+    Public Sub ContaSantanderComDigitoZeroGravada()
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Contas_Financeiras)(
+            Sub() FuncoesDados.TelaCadastroContasFinanceiras(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "ckbHabilitado"), CheckBox).Checked = True
+                For Each campo In New Dictionary(Of String, String) From {{"txtCodigoConta", "99128"}, {"txtCodigoBanco", "033"}, {"txtNomeConta", "TESTE I27 SANTANDER"}, {"txtNomeAgencia", "CENTRO"}, {"txtCodAgencia", "0001"}, {"txtContaCorrente", "01000004"}, {"txtDigitoVerificadorContaCorrente", "0"}, {"txtNomeFavorecido", "LOJA 1 LTDA"}, {"txtCpfCnpj", "11222333000181"}, {"txtCodigoConvenio", "12345"}, {"txtDigitoConvenio", "6"}}
+                    CType(Tela.Membro(t, campo.Key), Control).Text = campo.Value
+                Next
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Inválido")), String.Join(" / ", mensagens))
+        Assert.Equal(1, Ambiente.Consulta("SELECT [Conta Corrente] FROM [Contas Financeiras] WHERE [Nome Conta] = 'TESTE I27 SANTANDER'").Rows.Count)
+    End Sub
+
     ' Cadastros ▸ Lojas ▸ Pontos Franquia: a new points reason is saved with its points
     <Fact>
     Public Sub MotivoPontosNovoGravado()
