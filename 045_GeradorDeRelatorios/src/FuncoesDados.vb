@@ -47,6 +47,7 @@ Module FuncoesDados
             End If
             If ComCLS.ChecaDireitoAcesso("VISUALIZA RELATORIOS GERADOS", ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If ValorTemOriginalWEB() = False Then
