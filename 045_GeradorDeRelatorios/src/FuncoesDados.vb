@@ -482,7 +482,7 @@ Restart:
 
     ''' <summary>
     ''' Controle is late-bound and must expose ExportToHTML. The fixed folder is created whatever
-    ''' DiretorioInicial holds. Errors are swallowed, and Finally always puts back the default
+    ''' DiretorioInicial holds. Errors are shown in a message box, and Finally always puts back the default
     ''' cursor.
     ''' </summary>
     Public Sub ExportaRelatoriosHTML(ByVal Controle As Object, ByVal DiretorioInicial As String, ByVal NomeArquivoOriginal As String, ByVal Filtro As String)
@@ -497,6 +497,7 @@ Restart:
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             Cursor.Current = System.Windows.Forms.Cursors.Default
         End Try
@@ -504,7 +505,7 @@ Restart:
 
     ''' <summary>
     ''' Controle is late-bound and must expose ExportToText. The fixed folder is created whatever
-    ''' DiretorioInicial holds. Errors are swallowed, and Finally always puts back the default
+    ''' DiretorioInicial holds. Errors are shown in a message box, and Finally always puts back the default
     ''' cursor.
     ''' </summary>
     Public Sub ExportaRelatoriosTXT(ByVal Controle As Object, ByVal DiretorioInicial As String, ByVal NomeArquivoOriginal As String, ByVal Filtro As String)
@@ -519,6 +520,7 @@ Restart:
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             Cursor.Current = System.Windows.Forms.Cursors.Default
         End Try
