@@ -184,7 +184,7 @@ Public Class Microsiga
                     quantidade = Texto.fixo(Replace(Replace(Numero.c_double(CType(dr("quantidade"), String)).ToString("00.00"), ",", ""), ".", ""), 4, 1)
                     ' For example, 12.5 -> "0000000001250": 13 digits with two implied
                     ' decimals.
-                    valor = Texto.fixo(Replace(Numero.c_double(CType(dr("preço"), String)).ToString("00000000000.00"), ",", ""), 13, 1)
+                    valor = Texto.fixo(Replace(Replace(Numero.c_double(CType(dr("preço"), String)).ToString("00000000000.00"), ",", ""), ".", ""), 13, 1)
                     garçom = Texto.fixo(Numero.c_double(CType(dr("garçom"), String)).ToString("00000"), 5, 1)
                     cupomid = Texto.fixo(Numero.c_double(CType(dr("nº cupom"), String)).ToString("000000"), 6, 1)
                     conteudoTXT += cupom + hora + codigo + quantidade + valor + garçom + cupomid + Chr(13) + Chr(10)
