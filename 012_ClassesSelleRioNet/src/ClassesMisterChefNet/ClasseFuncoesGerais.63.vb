@@ -216,7 +216,7 @@ Partial Public Class ClasseFuncoesGerais
                                 transacao.Commit()
                             End If
 
-                            If CaixaRecebidoInsert(ConexaoDados, arquivo, nomeTabela.ToUpper()) = False Then
+                            If mapeamentoCampos Is Nothing OrElse CaixaRecebidoInsert(ConexaoDados, arquivo, nomeTabela.ToUpper()) = False Then
                                 Return False
                             End If
                         End If
