@@ -45,7 +45,7 @@ Public Class TaldaviaMenuFiscal
             PopUpTela.Manager = bmrMenu
 
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
