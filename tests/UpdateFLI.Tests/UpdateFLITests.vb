@@ -96,6 +96,29 @@ Public Class UpdateFLITests
         End Try
     End Sub
 
+    ' a timer interval from the INI that the timer cannot take stops the setting up, and says so
+    <Fact>
+    Public Sub IntervaloInvalidoAvisa()
+        Dim ini = Path.Combine(Ambiente.Pasta, "C:/Ms/dravedex/dravedex.ini")
+        Dim anterior = File.ReadAllBytes(ini)
+        Dim arquivo = Path.Combine(Ambiente.Pasta, "mensagens-intervalo.txt")
+        File.AppendAllText(ini, vbCrLf & "[UpdateFLI]" & vbCrLf & "Timer=0" & vbCrLf)
+        Try
+            Using processo = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UpdateFLI.Tests.exe") & """ """ & arquivo & """") With {
+                .UseShellExecute = False, .WorkingDirectory = Ambiente.Pasta})
+                Dim limite As Date = Now.AddSeconds(30)
+                While Not File.Exists(arquivo) AndAlso Now < limite
+                    Threading.Thread.Sleep(200)
+                End While
+                processo.Kill()
+            End Using
+            Assert.True(File.Exists(arquivo), "no message")
+            Assert.Contains("Interval", File.ReadAllText(arquivo))
+        Finally
+            File.WriteAllBytes(ini, anterior)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Answers OK to each message box shown while it lives and hands on its text.
     ''' </summary>
