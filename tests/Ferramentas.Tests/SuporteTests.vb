@@ -39,12 +39,14 @@ Partial Public Class FerramentasTests
 
     ' Suporte › Copiar Banco attaches a database Suporte from the shipped blank database
     ' (Dados\Original), fills it with the checked tables of the database in use, detaches it and zips
-    ' its files with the INI files into Dados\Suporte\BancoSuporte.zip
+    ' its files with the INI files into Dados\Suporte\BancoSuporte.zip; the IBGE tables are not copied, so
+    ' Suporte keeps the rows the blank database holds in them
     <Fact>
     Public Sub CopiaDoBancoParaSuporte()
         Dim banco = BancoEmUso("FERRAMENTASSUPORTE", "LINHA 992")
+        Consulta(banco, "CREATE TABLE [IBGE UF] ([Nome] varchar(50))")
         Consulta("master", "DROP DATABASE IF EXISTS [ORIGINALTESTE]; DROP DATABASE IF EXISTS [Suporte]; CREATE DATABASE [ORIGINALTESTE]")
-        Consulta("ORIGINALTESTE", "CREATE TABLE [Teste] ([Nome] varchar(50))")
+        Consulta("ORIGINALTESTE", "CREATE TABLE [Teste] ([Nome] varchar(50)); CREATE TABLE [IBGE UF] ([Nome] varchar(50)); INSERT INTO [IBGE UF] ([Nome]) VALUES ('UF MODELO')")
         ArquivosDoBanco("ORIGINALTESTE", Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Dados/Original"))
         Dim suporte = PastaVista("C:/Ms/MisterChefNet/Dados/Suporte")
         Dim local = Config.ConexaoDadosLocal, bancoLocal = Config.BancoDadosLocal
@@ -63,40 +65,8 @@ Partial Public Class FerramentasTests
                 Dim nomes = zip.Entries.Select(Function(e) e.Name).ToList()
                 Assert.Contains("MisterChefNet.ini", nomes)
                 Using leitor As New StreamReader(zip.Entries.First(Function(e) e.Name = "MISTERCHEFNET.MDF").Open())
-                    Assert.Contains("LINHA 992", leitor.ReadToEnd())
-                End Using
-            End Using
-        Finally
-            Config.ConexaoDadosLocal = local
-            Config.BancoDadosLocal = bancoLocal
-            Executa("rm", "-f """ & Vista("C:/Ms/MisterChefNet/Dados/Suporte") & """")
-            Consulta("master", "DROP DATABASE IF EXISTS [" & banco & "]; DROP DATABASE IF EXISTS [Suporte]")
-        End Try
-    End Sub
-    ' the IBGE tables are not copied: Suporte keeps the rows the shipped blank database holds in them
-    <Fact>
-    Public Sub CopiaParaSuporteGuardaAsTabelasIBGE()
-        Dim banco = BancoEmUso("FERRAMENTASIBGE", "LINHA 993")
-        Consulta(banco, "CREATE TABLE [IBGE UF] ([Nome] varchar(50))")
-        Consulta("master", "DROP DATABASE IF EXISTS [ORIGINALTESTE]; DROP DATABASE IF EXISTS [Suporte]; CREATE DATABASE [ORIGINALTESTE]")
-        Consulta("ORIGINALTESTE", "CREATE TABLE [Teste] ([Nome] varchar(50)); CREATE TABLE [IBGE UF] ([Nome] varchar(50)); INSERT INTO [IBGE UF] ([Nome]) VALUES ('UF MODELO')")
-        ArquivosDoBanco("ORIGINALTESTE", Path.Combine(Ambiente.Pasta, "C:/Ms/MisterChefNet/Dados/Original"))
-        Dim suporte = PastaVista("C:/Ms/MisterChefNet/Dados/Suporte")
-        Dim local = Config.ConexaoDadosLocal, bancoLocal = Config.BancoDadosLocal
-        Config.ConexaoDadosLocal = local.Replace("database=MISTERCHEFNET", "database=" & banco)
-        Config.BancoDadosLocal = banco
-        Try
-            Using tela As New FRM_Suporte_Copia_Banco_Dados
-                tela.Show()
-                Dim item = Function(nome As String) CType(GetType(FRM_Suporte_Copia_Banco_Dados).GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tela), DevExpress.XtraBars.BarItem)
-                item("btnMenuMarcarTodos").PerformClick()
-                Dim mensagens = Respondendo(Sub() item("btnMenuCopiar").PerformClick())
-                Assert.True(mensagens.Any(Function(m) m.Contains("BancoSuporte.zip")), String.Join(" / ", mensagens))
-            End Using
-            Using zip = ZipFile.OpenRead(Path.Combine(suporte, "BancoSuporte.zip"))
-                Using leitor As New StreamReader(zip.Entries.First(Function(e) e.Name = "MISTERCHEFNET.MDF").Open())
                     Dim dados = leitor.ReadToEnd()
-                    Assert.Contains("LINHA 993", dados)
+                    Assert.Contains("LINHA 992", dados)
                     Assert.Contains("UF MODELO", dados)
                 End Using
             End Using

@@ -193,7 +193,8 @@ Public Class TerminaisTests
             Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'TRANSFERÊNCIA')")
         End Try
     End Sub
-    ' After the order, the terminal asks for the table's bill: its account is closed
+    ' After the order, the terminal asks for the table's bill: its account is closed; a second
+    ' request for the closed table is told so, and the terminal does not leave the table held
     <Fact>
     Public Sub ContaSolicitadaFechaAMesa()
         Dim comCls = Inicia()
@@ -209,38 +210,13 @@ Public Class TerminaisTests
         Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'FECHAMENTO')")
         Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Incluir], [Gravar], [Excluir], [Visualizar]) VALUES (1, 1, 'PDV', 'LANÇAMENTO', 1, 1, 1, 1), (1, 1, 'PDV', 'FECHAMENTO', 1, 1, 1, 1)")
         Try
-            Dim log = Terminal_("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2", "67 " & Terminal & " " & Mesa & " 2")
-            Assert.True(Ambiente.Consulta("SELECT * FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa).Rows.Count = 1, log)
-        Finally
-            Ambiente.Consulta("DELETE FROM [Coletores] WHERE [Coletor] = '" & Terminal & "'")
-            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (" & Mesa & ", " & Destino & ")")
-            Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
-            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
-            Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'FECHAMENTO')")
-        End Try
-    End Sub
-    ' A second bill request for the table already closed is told so, and the terminal does not
-    ' leave the table held as being typed
-    <Fact>
-    Public Sub ContaJaFechadaNaoPrendeAMesa()
-        Dim comCls = Inicia()
-        comCls.ComPrint = False
-        Dim cripto As New ClasseSegurancaInterna
-        Ambiente.Consulta("UPDATE [Funcionários] SET [Senha] = '" & cripto.CriptografaMisterChef("4660", True) & "' WHERE [Código Funcionário] = 1")
-        Ambiente.Consulta("DELETE FROM [Coletores] WHERE [Coletor] = '" & Terminal & "'")
-        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
-        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
-        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
-                          "VALUES (" & Produto & ", 'CHOPP RF', 9.5, 1, 0, 'F', 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
-        Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'FECHAMENTO')")
-        Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Incluir], [Gravar], [Excluir], [Visualizar]) VALUES (1, 1, 'PDV', 'LANÇAMENTO', 1, 1, 1, 1), (1, 1, 'PDV', 'FECHAMENTO', 1, 1, 1, 1)")
-        Try
             Dim log = Terminal_("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2", "67 " & Terminal & " " & Mesa & " 2", "67 " & Terminal & " " & Mesa & " 2")
+            Assert.True(Ambiente.Consulta("SELECT * FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa).Rows.Count = 1, log)
             Assert.True(log.Substring(log.LastIndexOf("funcao 67")).Contains("Conta Fechada"), log)
             Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Status Mesa] WHERE [arz Numero] = " & Mesa).Rows.Count)
         Finally
             Ambiente.Consulta("DELETE FROM [Coletores] WHERE [Coletor] = '" & Terminal & "'")
-            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa)
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] IN (" & Mesa & ", " & Destino & ")")
             Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa)
             Ambiente.Consulta("DELETE FROM [Status Mesa] WHERE [arz Numero] = " & Mesa)
             Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
