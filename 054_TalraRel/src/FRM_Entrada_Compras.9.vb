@@ -160,7 +160,7 @@ Partial Public Class FRM_Entrada_Compras
                 Me.Cursor = Cursors.WaitCursor
                 Me.lblAguarde2.Visible = True
                 Application.DoEvents()
-                ' There is no timeout. This returns only when the stored status leaves 1, polling
+                ' There is no timeout. This returns when the stored status leaves 1 or cannot be read, polling
                 ' once per second, and messages are pumped only once, before the loop.
                 While statusInventario = 1
                     If UltimoDataInventarioSPED() = Nothing Then Exit While

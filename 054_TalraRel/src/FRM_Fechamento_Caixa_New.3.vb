@@ -446,7 +446,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
                     End If
 
                     ' Polls the latest inventory row once a second on the UI thread, with no
-                    ' timeout. It leaves only when the status becomes something other than 1,
+                    ' timeout. It leaves when the status cannot be read or becomes other than 1,
                     ' so a failed run's status 2 ends the wait.
                     While statusInventario = 1
                         If UltimoDataInventarioSPED() = Nothing Then Exit While

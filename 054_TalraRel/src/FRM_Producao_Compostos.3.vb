@@ -507,7 +507,7 @@ Partial Public Class FRM_Producao_Compostos
 
                     Application.DoEvents()
 
-                    ' The wait runs on the UI thread and ends only when the re-read status is
+                    ' The wait runs on the UI thread and ends when the status cannot be re-read or is
                     ' not 1. UltimoDataInventarioSPED refreshes statusInventario once a
                     ' second. The label is shown by the DoEvents above, before the loop starts.
                     Do While Me.statusInventario = 1

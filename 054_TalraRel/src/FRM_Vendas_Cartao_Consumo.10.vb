@@ -63,7 +63,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                     Cursor = Cursors.WaitCursor
                     lblAguarde2.Visible = True
                     Application.DoEvents()
-                    ' Only a status other than 1 ends this loop. The thread sleeps between
+                    ' A status other than 1, or one that cannot be read, ends this loop. The thread sleeps between
                     ' polls, so the form does not repaint until the inventory leaves the running
                     ' state.
                     While statusInventario = 1

@@ -480,7 +480,7 @@ Partial Public Class FRM_Vendas_Entrega
 
                     Application.DoEvents()
 
-                    ' Polls once per second on the UI thread and leaves only when the status
+                    ' Polls once per second on the UI thread and leaves when the status cannot be read or
                     ' becomes other than 1. The screen is repainted only by the single
                     ' DoEvents above.
                     While statusInventario = 1

@@ -82,7 +82,7 @@ Partial Public Class Frm_Balcao_Touch
                 ' Lets the label and wait cursor paint before the work that follows blocks the UI
                 ' thread.
                 Application.DoEvents()
-                ' Polls once per second on the UI thread and leaves only when the reread status is
+                ' Polls once per second on the UI thread and leaves when the status cannot be reread or is
                 ' not 1, so a status 2 left by a failed run also ends the wait.
                 While statusInventario = 1
                     If UltimoDataInventarioSPED() = Nothing Then Exit While
