@@ -629,6 +629,8 @@ Partial Public Class FRM_Ato_COTEPE_ICMS_35_2005
             End If
 
             If Not RetornaConsulta(dsC, Config.ConexaoDados, QueryCmd) Then
+                FileClose(intFile)
+                If Dir(arqName) <> vbNullString Then Kill(arqName)
                 Exit Sub
             End If
 
@@ -648,7 +650,7 @@ Partial Public Class FRM_Ato_COTEPE_ICMS_35_2005
                 item09 = StringConverteEFD("C020", "CHV_NFE", dsC.Tables(0).Rows(X).Item("CHV_NFE"), 44)
                 item10 = EpoochConverteEFD("C020", "DT_EMIS", C_Date(dsC.Tables(0).Rows(X)("DT_EMIS")), False)
                 item11 = EpoochConverteEFD("C020", "DT_DOC", C_Date(dsC.Tables(0).Rows(X)("DT_DOC")), False)
-                item12 = StringConverteEFD("C020", "COD_NAT", dsC.Tables(0).Rows(X).Item("COD_NAT"), 0, True)
+                item12 = StringConverteEFD("C020", "COD_NAT", dsC.Tables(0).Rows(X).Item("COD_NAT"), Len(dsC.Tables(0).Rows(X).Item("COD_NAT").ToString()))
                 item13 = NumeroConverteEFD("C020", "IND_PGTO", dsC.Tables(0).Rows(X).Item("IND_PGTO"), 1, False, False, 2)
                 item14 = NumeroConverteEFD("C020", "VL_DOC", dsC.Tables(0).Rows(X).Item("VL_DOC"), 0, True, False, 2)
                 item15 = NumeroConverteEFD("C020", "VL_DESC", dsC.Tables(0).Rows(X).Item("VL_DESC"), 0, True, False, 2)
@@ -663,7 +665,7 @@ Partial Public Class FRM_Ato_COTEPE_ICMS_35_2005
                 item24 = NumeroConverteEFD("C020", "VL_ICMS_ST", dsC.Tables(0).Rows(X).Item("VL_ICMS_ST"), 0, True, False, 2)
                 item25 = NumeroConverteEFD("C020", "VL_AT", dsC.Tables(0).Rows(X).Item("VL_AT"), 0, True, False, 2)
                 item26 = NumeroConverteEFD("C020", "VL_IPI", dsC.Tables(0).Rows(X).Item("VL_IPI"), 0, True, False, 2)
-                item27 = StringConverteEFD("C020", "COD_INF_OBS", dsC.Tables(0).Rows(X).Item("COD_INF_OBS"), 0, True)
+                item27 = StringConverteEFD("C020", "COD_INF_OBS", dsC.Tables(0).Rows(X).Item("COD_INF_OBS"), Len(dsC.Tables(0).Rows(X).Item("COD_INF_OBS").ToString()))
 
                 ' Every converter adds its own leading "|". The closing "|" here gives each record
                 ' a separator at both ends.
@@ -686,6 +688,8 @@ Partial Public Class FRM_Ato_COTEPE_ICMS_35_2005
             End If
 
             If Not RetornaConsulta(dsC, Config.ConexaoDados, QueryCmd) Then
+                FileClose(intFile)
+                If Dir(arqName) <> vbNullString Then Kill(arqName)
                 Exit Sub
             End If
 
@@ -693,8 +697,8 @@ Partial Public Class FRM_Ato_COTEPE_ICMS_35_2005
 
 
                 item01 = StringConverteEFD("C550", "REG", "C550", 4)
-                item02 = NumeroConverteEFD("C550", "CPF", dsC.Tables(0).Rows(X).Item("CPF"), 11, True, False, 2)
-                item03 = NumeroConverteEFD("C550", "CNPJ", dsC.Tables(0).Rows(X).Item("CNPJ"), 14, True, False, 2)
+                item02 = StringConverteEFD("C550", "CPF", dsC.Tables(0).Rows(X).Item("CPF"), 11)
+                item03 = StringConverteEFD("C550", "CNPJ", dsC.Tables(0).Rows(X).Item("CNPJ"), 14)
                 item04 = StringConverteEFD("C550", "COD_MOD", dsC.Tables(0).Rows(X).Item("COD_MOD"), 2, True)
                 item05 = NumeroConverteEFD("C550", "COD_SIT", dsC.Tables(0).Rows(X).Item("COD_SIT"), 2, False, True, 2)
                 item06 = StringConverteEFD("C550", "SER", dsC.Tables(0).Rows(X).Item("SER"), 3)
@@ -708,7 +712,7 @@ Partial Public Class FRM_Ato_COTEPE_ICMS_35_2005
                 item14 = NumeroConverteEFD("C550", "VL_MERC", dsC.Tables(0).Rows(X).Item("VL_MERC"), 0, True, False, 2)
                 item15 = NumeroConverteEFD("C550", "VL_BC_ICMS", dsC.Tables(0).Rows(X).Item("VL_BC_ICMS"), 0, True, False, 2)
                 item16 = NumeroConverteEFD("C550", "VL_ICMS", dsC.Tables(0).Rows(X).Item("VL_ICMS"), 0, True, False, 2)
-                item17 = StringConverteEFD("C550", "COD_INF_OBS", dsC.Tables(0).Rows(X).Item("COD_INF_OBS"), 0, True)
+                item17 = StringConverteEFD("C550", "COD_INF_OBS", dsC.Tables(0).Rows(X).Item("COD_INF_OBS"), Len(dsC.Tables(0).Rows(X).Item("COD_INF_OBS").ToString()))
 
 
                 strLinha = item01 & item02 & item03 & item04 & item05 & item06 & item07 & item08 & item09 & item10 & item11 & item12 & item13 & item14 & item15 & item16 & item17 & "|" & vbNewLine
@@ -728,6 +732,8 @@ Partial Public Class FRM_Ato_COTEPE_ICMS_35_2005
             End If
 
             If Not RetornaConsulta(dsC, Config.ConexaoDados, QueryCmd) Then
+                FileClose(intFile)
+                If Dir(arqName) <> vbNullString Then Kill(arqName)
                 Exit Sub
             End If
 
@@ -735,8 +741,8 @@ Partial Public Class FRM_Ato_COTEPE_ICMS_35_2005
 
 
                 item01 = StringConverteEFD("C600", "LIN", "C600", 4)
-                item02 = NumeroConverteEFD("C600", "CPF", dsC.Tables(0).Rows(X).Item("CPF"), 11, True, False, 2)
-                item03 = NumeroConverteEFD("C600", "CNPJ", dsC.Tables(0).Rows(X).Item("CNPJ"), 14, True, False, 2)
+                item02 = StringConverteEFD("C600", "CPF", dsC.Tables(0).Rows(X).Item("CPF"), 11)
+                item03 = StringConverteEFD("C600", "CNPJ", dsC.Tables(0).Rows(X).Item("CNPJ"), 14)
                 item04 = StringConverteEFD("C600", "COD_MOD", dsC.Tables(0).Rows(X).Item("COD_MOD"), 2, True)
                 item05 = NumeroConverteEFD("C600", "COD_SIT", dsC.Tables(0).Rows(X).Item("COD_SIT"), 2, False, True, 2)
                 item06 = NumeroConverteEFD("C600", "ECF_CX", dsC.Tables(0).Rows(X).Item("ECF_CX"), 0, False, False, 2)
