@@ -222,8 +222,8 @@ Public Class FRM_Atualizacao_Taxa_Entrega
 
             For Linha = 0 To GridView2.RowCount - 1
 
-                Dim taxatual As Double
-                Dim taxanova As Double
+                Dim taxatual As Double = 0
+                Dim taxanova As Double = 0
 
                 If Not String.IsNullOrEmpty(GridView2.GetRowCellDisplayText(Linha, "Taxa de Entrega Atual")) Then
                     taxatual = CDbl(GridView2.GetRowCellDisplayText(Linha, "Taxa de Entrega Atual"))
