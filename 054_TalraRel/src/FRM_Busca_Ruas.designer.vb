@@ -16,6 +16,7 @@ Partial Class FRM_Busca_Ruas
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Busca_Ruas))
         Me.panelDataGrid = New System.Windows.Forms.Panel()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
@@ -45,8 +46,8 @@ Partial Class FRM_Busca_Ruas
         Me.btnAnterior = New DevExpress.XtraBars.BarButtonItem()
         Me.btnProximo = New DevExpress.XtraBars.BarButtonItem()
         Me.btnFim = New DevExpress.XtraBars.BarButtonItem()
-        Me.imlMenu = New System.Windows.Forms.ImageList()
-        Me.bmrMenu = New DevExpress.XtraBars.BarManager()
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
         Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
