@@ -54,13 +54,13 @@ Public Class FRM_Busca_Ruas
             ' box. The initial street must therefore be assigned after this line, or it would be
             ' wiped.
             cBoxPesquisa.SelectedIndex = 1
-            ' Assigning the text raises TextChanged, which runs FiltraOnLine with whatever city
-            ' text is present at this moment.
-            txtBuscaRapida.Text = Rua_Inicial
-
             ' Changing the city never re-runs the search on its own. It is read only when the
             ' street/CEP text changes.
             txtCidade.Text = Cidade_Inicial
+
+            ' Assigning the text raises TextChanged, which runs FiltraOnLine with whatever city
+            ' text is present at this moment.
+            txtBuscaRapida.Text = Rua_Inicial
 
             PageLoad = True
         Catch ex As Exception
