@@ -211,7 +211,7 @@ Public Class FRM_Cadastro_Area_Loja
             ' The duplicate check runs before anything is executed. On a hit the name box is
             ' cleared and False keeps the form in insert mode.
             Dim DtJaCadastrado As DataTable = ComCLS.CarregaDropGrid(Config.ConexaoDados, "Execute Area_Loja_Seleciona_NOME " & Formata_Texto_Dados(txtNome.Text), "", False)
-            If Not DtJaCadastrado Is Nothing And DtJaCadastrado.Rows.Count > 0 Then
+            If Not DtJaCadastrado Is Nothing AndAlso DtJaCadastrado.Rows.Count > 0 Then
                 MsgBox("Já existe uma região cadastrada com esse nome!", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtNome, False)
                 Exit Function
@@ -238,9 +238,9 @@ Public Class FRM_Cadastro_Area_Loja
             Sql = Sql & "," & Formata_Texto_Dados(Config.ConfigUsuarioNome)
 
             Dim DtJaCadastrado As DataTable = ComCLS.CarregaDropGrid(Config.ConexaoDados, "Execute Area_Loja_Seleciona_NOME " & Formata_Texto_Dados(txtNome.Text), "", False)
-            ' More than one match is required here, unlike the insert check, so a single row with
-            ' this name, such as the edited area keeping its own name, is let through.
-            If Not DtJaCadastrado Is Nothing And DtJaCadastrado.Rows.Count > 1 Then
+            ' Only a match with another area code counts here, unlike the insert check, so the
+            ' edited area keeping its own name is let through.
+            If Not DtJaCadastrado Is Nothing AndAlso OutraAreaComMesmoNome(DtJaCadastrado) Then
                 MsgBox("Já existe uma área cadastrada com esse nome!", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtNome, False)
                 Exit Function
@@ -254,6 +254,13 @@ Public Class FRM_Cadastro_Area_Loja
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
         End Try
+    End Function
+
+    Private Function OutraAreaComMesmoNome(ByVal Dt As DataTable) As Boolean
+        For Each Linha As DataRow In Dt.Rows
+            If Convert.ToString(Linha("CODIGO_AREA")) <> txtCodigo.Text Then Return True
+        Next
+        Return False
     End Function
 
     Private Function SelecionaRegistro(ByVal Codigo As String, ByVal TemGUID As Boolean) As Boolean
