@@ -743,7 +743,8 @@ Public Class FRM_Cadastro_Bairros
             SelecionaRegistro(Codigo, False)
 
             ' adiciona 1 a linha de selecao
-            GridView2.FocusedRowHandle = Row + 1
+            Row = Row + 1
+            GridView2.FocusedRowHandle = Row
 
         Catch exception As Exception
             MontaMsgErro(exception.Message, True)
