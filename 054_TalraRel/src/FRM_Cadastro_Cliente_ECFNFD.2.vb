@@ -247,7 +247,7 @@ Partial Public Class FRM_Cadastro_Cliente_ECFNFD
                     If cbFisicaJuridica.SelectedIndex = 0 Then
                         LimpaeFoco(txtCPF, False)
                     Else
-                        LimpaeFoco(txtCPF, False)
+                        LimpaeFoco(txtCNPJ, False)
                     End If
                 End If
             End If
