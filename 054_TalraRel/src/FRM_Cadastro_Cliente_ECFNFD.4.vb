@@ -441,8 +441,13 @@ Partial Public Class FRM_Cadastro_Cliente_ECFNFD
             endereco = txtEndereco.Text
 
             dataNascimento = ""
-            ' The return value is ignored, so an unparseable birth date is saved as empty.
-            GetDataNascimento(dataNascimento)
+            ' An unparseable birth date stops the save with a message.
+            If GetDataNascimento(dataNascimento) = False Then
+                MsgBox("Data de nascimento inválida, verifique dia, mês e ano!", MsgBoxStyle.Exclamation, Config.paf_nome)
+                cboDia.Focus()
+                ClienteInsertAtualiza = False
+                Exit Function
+            End If
 #Region "Insert/Atualiza"
             Select Case ComCLS.ClienteInsert(Config.ConexaoDados, Config.TemWEB, txtNomeCliente.Text, Config.ConfigUsuarioNome, endereco.Trim, txtBairro.Text, cbCidade.Text, cbEstado.Text, txtCEP.Text, txtDDD.Text, txtTelefone.Text, "", txtEmail.Text, "", txtCPF.Text, "", "", False, dataNascimento,
                                               cbFisicaJuridica.SelectedItem, True, "", True, True, True, "", "", "", "", ClasseFuncoesGerais.ConfigLoja, txtCNPJ.Text, txtIE.Text, GUID, "", "", False, "", "", "", "", "", "", False, True, "", "", "", "", "", "", Nothing, Nothing, CInt(Numero.c_double(txtNumero.Text)), txtComplemento.Text, 0, 0, 0,
