@@ -219,6 +219,7 @@ Partial Public Class FRM_Cadastro_Cliente_ECFNFD
         Catch ex As Exception
             FuncoesDados.ComCLS.cErro.GravaLogErro(ex, Me, "", False)
         Finally
+            FrmTeclado.Dispose()
             FrmTeclado = Nothing
         End Try
 
@@ -340,7 +341,7 @@ Partial Public Class FRM_Cadastro_Cliente_ECFNFD
             ' SelectedIndex is zero-based, so +1 gives months 1 to 12, and February needs the year
             ' for 28 or 29 days.
             Me.CarregarDiasDoMes(cboMes.SelectedIndex + 1, C_numCampo(cboAno.Text, False))
-            If cboDia.Items.Contains(ItemAtual) Then
+            If ItemAtual < cboDia.Items.Count Then
                 cboDia.SelectedIndex = ItemAtual
             Else
                 cboDia.SelectedIndex = cboDia.Items.Count - 1
