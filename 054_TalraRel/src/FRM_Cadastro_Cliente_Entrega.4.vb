@@ -364,11 +364,11 @@ Partial Public Class FRM_Cadastro_Cliente_Entrega
                 Exit Function
             Else
                 If controle.Name = "txtCPF" Then
-                    controle.Text = Convert.ToInt64(VariavelInputPadrao).ToString("000\.000\.000\-00")
+                    controle.Text = FormataDigitos(VariavelInputPadrao, "000\.000\.000\-00")
                 ElseIf controle.Name = "txtCNPJ" Then
-                    controle.Text = Convert.ToInt64(VariavelInputPadrao).ToString("00\.000\.000\/0000\-00")
+                    controle.Text = FormataDigitos(VariavelInputPadrao, "00\.000\.000\/0000\-00")
                 ElseIf controle.Name = "txtCEP" Then
-                    controle.Text = Convert.ToInt64(VariavelInputPadrao).ToString("00000\-000")
+                    controle.Text = FormataDigitos(VariavelInputPadrao, "00000\-000")
                 Else
                     controle.Text = VariavelInputPadrao
                 End If
@@ -376,6 +376,15 @@ Partial Public Class FRM_Cadastro_Cliente_Entrega
             End If
         Catch ex As Exception
         End Try
+    End Function
+
+    Private Function FormataDigitos(ByVal valor As String, ByVal mascara As String) As String
+        Dim digitos As String = New String(valor.Where(AddressOf Char.IsDigit).ToArray())
+        Dim numero As Long
+        If Long.TryParse(digitos, numero) Then
+            Return numero.ToString(mascara)
+        End If
+        Return valor
     End Function
 
 End Class
