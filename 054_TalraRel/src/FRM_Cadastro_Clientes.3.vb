@@ -128,6 +128,8 @@ Partial Public Class FRM_Cadastro_Clientes
                 End If
 
             End While
+            Leitor.Close()
+            Conn_Leitor.Close()
             ' Drops the trailing comma. With no non-null store rows the string is empty,
             ' Remove(-1) throws, the catch below shows the message and PageLoad returns False, so
             ' the form closes.
