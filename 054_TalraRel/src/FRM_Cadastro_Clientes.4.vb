@@ -122,7 +122,7 @@ Partial Public Class FRM_Cadastro_Clientes
                 pboxFoto.Image.Save(stream, System.Drawing.Imaging.ImageFormat.Jpeg)
 
                 Dim bytFoto() As Byte = stream.ToArray()
-                If Not ComCLS.SalvaImagem(bytFoto, CInt(txtCodigoCliente.Text), CInt(txtLoja.Text)) Then Return bolRetorno
+                If Not ComCLS.SalvaImagem(bytFoto, CInt(txtCodigoCliente.Text), CInt(txtLoja.Text)) Then Return False
             End If
         Catch ex As Exception
             MontaMsgErro(ex.Message, True)
