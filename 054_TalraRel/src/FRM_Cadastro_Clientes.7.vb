@@ -226,7 +226,7 @@ Partial Public Class FRM_Cadastro_Clientes
             End If
             ExibeColunaLoja()
 
-            GridControl1.Focus()
+            GridControl2.Focus()
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
