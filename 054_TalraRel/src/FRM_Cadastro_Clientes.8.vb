@@ -676,13 +676,14 @@ Partial Public Class FRM_Cadastro_Clientes
                 Exit Function
             End If
 
-            IsDBNull(SqlDtr.Item(Campo1))
-            Dim Image As Byte()
-            Image = SqlDtr.Item(Campo1)
-            ' The stream is not disposed, because an Image created from a stream needs that stream
-            ' open for the image's whole lifetime.
-            Dim Stream As New MemoryStream(Image)
-            pboxFoto.Image = Bitmap.FromStream(Stream)
+            If Not IsDBNull(SqlDtr.Item(Campo1)) Then
+                Dim Image As Byte()
+                Image = SqlDtr.Item(Campo1)
+                ' The stream is not disposed, because an Image created from a stream needs that stream
+                ' open for the image's whole lifetime.
+                Dim Stream As New MemoryStream(Image)
+                pboxFoto.Image = Bitmap.FromStream(Stream)
+            End If
 
             ProcuraCampos1Figura = True
 
@@ -707,7 +708,8 @@ Partial Public Class FRM_Cadastro_Clientes
 
         ' File.Copy without the overwrite flag throws if the target exists, so any earlier copy is
         ' deleted first.
-        If File.Exists("c:\ms\misterchefnet\foto.jpg") Then
+        Dim MesmoArquivo As Boolean = String.Equals(Path.GetFullPath(ImageURL), Path.GetFullPath("c:\ms\misterchefnet\foto.jpg"), StringComparison.OrdinalIgnoreCase)
+        If File.Exists("c:\ms\misterchefnet\foto.jpg") And Not MesmoArquivo Then
             Kill("c:\ms\misterchefnet\foto.jpg")
         End If
 
@@ -715,7 +717,9 @@ Partial Public Class FRM_Cadastro_Clientes
 
             Try
                 ' If the copy fails, the routine returns before the picture box is touched.
-                File.Copy(ImageURL, "c:\ms\misterchefnet\foto.jpg")
+                If Not MesmoArquivo Then
+                    File.Copy(ImageURL, "c:\ms\misterchefnet\foto.jpg")
+                End If
             Catch ex As Exception
                 MsgBox("Não foi possivel copiar o arquivo!", MsgBoxStyle.Critical, Config.paf_nome)
                 Exit Sub
@@ -728,9 +732,13 @@ Partial Public Class FRM_Cadastro_Clientes
             Dim g As Graphics = Graphics.FromImage(tPequeno)
             g.InterpolationMode = InterpolationMode.HighQualityBicubic
             g.DrawImage(tGrande, New Rectangle(0, 0, tPequeno.Width, tPequeno.Height))
+            g.Dispose()
+            tGrande.Dispose()
             Dim ms As New MemoryStream
             tPequeno.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
             pboxFoto.Image = New Bitmap(tPequeno)
+            ms.Dispose()
+            tPequeno.Dispose()
             pboxFoto.Visible = True
             ' The photo takes the place of the grid on screen.
             GridControl1.Visible = False
