@@ -15,6 +15,7 @@ Public Partial Class FRM_Cadastro_ClientesEnderecos
     Private _idCliente As Integer = 0
     Private _lojaCliente As Integer = 0
     Private _idEndereco As Integer = 0
+    Private IgnoraTrocaLinha As Boolean = False
 
 #End Region
 
@@ -86,20 +87,23 @@ Public Partial Class FRM_Cadastro_ClientesEnderecos
     Private Function CarregamentoGridEnderecos() As Boolean
 
         Try
+            IgnoraTrocaLinha = True
 
             If Not CarregaGridTotalLocal(Config.ConexaoDados, gridControlEnderecos, "Clientes_Endereco_Carrega_Grade " & _lojaCliente.ToString & ", " & _idCliente.ToString & ", 0", Config.TemWEB) Then Return False
             gridControlEnderecos.Visible = True
+
+            Try
+                gridViewEnderecos.FocusedRowHandle = Row
+            Catch ex As Exception
+
+            End Try
 
             Return True
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", True)
-        End Try
-
-        Try
-            gridViewEnderecos.FocusedRowHandle = Row
-        Catch ex As Exception
-
+        Finally
+            IgnoraTrocaLinha = False
         End Try
     End Function
 
@@ -682,9 +686,15 @@ Public Partial Class FRM_Cadastro_ClientesEnderecos
     Private Sub gridViewEnderecos_FocusedRowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles gridViewEnderecos.FocusedRowChanged
         If VariavelGravacao = False Then
             Call SelecionaLinhaGrid()
-        Else
-            'Antes de sair, verifica se não esta inserindo um novo registro
-            MontaMsgBox("Conclua ou cancele a inclusão do novo item antes de encerrar a tela!", vbAbortRetryIgnore, Config.paf_nome)
+        ElseIf Not IgnoraTrocaLinha AndAlso e.PrevFocusedRowHandle <> e.FocusedRowHandle Then
+            'Antes de trocar de linha, verifica se não esta inserindo um novo registro
+            IgnoraTrocaLinha = True
+            Try
+                gridViewEnderecos.FocusedRowHandle = e.PrevFocusedRowHandle
+            Finally
+                IgnoraTrocaLinha = False
+            End Try
+            MontaMsgBox("Conclua ou cancele a inclusão do novo item antes de selecionar outro registro!", 2, Config.paf_nome)
         End If
     End Sub
 
