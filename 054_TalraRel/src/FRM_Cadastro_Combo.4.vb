@@ -32,7 +32,7 @@ Partial Public Class FRM_Cadastro_Combo
             Next
             ' Saving replaces rather than merges. Every subgroup of this combo in this store is
             ' deleted, then each grid row and its selected products are inserted again.
-            InserirAtualizaRegistro(Config.ConexaoDados, "Execute ComboProduto_Delete_Subgrupos " & crtNumero(txtCodigo.Text) & "," & ConfigLoja, Config.TemWEB)
+            If Not InserirAtualizaRegistro(Config.ConexaoDados, "Execute ComboProduto_Delete_Subgrupos " & crtNumero(txtCodigo.Text) & "," & ConfigLoja, Config.TemWEB) Then Return False
             If Not SubGruposEdicao Is Nothing And SubGruposEdicao.Rows.Count > 0 Then
                 For Each dr As DataRow In SubGruposEdicao.Rows
                     Dim codigoSubgrupo
@@ -43,7 +43,7 @@ Partial Public Class FRM_Cadastro_Combo
                     SQL &= "," & codigoSubgrupo
                     SQL &= "," & crtTexto(ConfigLoja)
                     SQL &= "," & dr("QuantidadeItens")
-                    InserirAtualizaRegistro(Config.ConexaoDados, SQL, Config.TemWEB)
+                    If Not InserirAtualizaRegistro(Config.ConexaoDados, SQL, Config.TemWEB) Then Return False
 
                     ' Hashtable keys match by type as well as value. codigoSubgrupo is an Object
                     ' here, so it is converted to Integer to find the keys added as Integer.
@@ -58,7 +58,7 @@ Partial Public Class FRM_Cadastro_Combo
                             SQL &= "," & C_numCampo(dr("codigoSubGrupo"), False)
                             SQL &= "," & crtTexto(ConfigLoja)
                             SQL &= "," & dr1("codigo")
-                            InserirAtualizaRegistro(Config.ConexaoDados, SQL, Config.TemWEB)
+                            If Not InserirAtualizaRegistro(Config.ConexaoDados, SQL, Config.TemWEB) Then Return False
                         Next
                     End If
                 Next
