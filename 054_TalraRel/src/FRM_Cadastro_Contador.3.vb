@@ -435,7 +435,7 @@ Partial Public Class FRM_Cadastro_Contador
             'Update Normal
             Dim sSQL As String
 
-            sSQL = "Execute Contadores_Delete_Registro " & crtNumero(txtCRC.Text)
+            sSQL = "Execute Contadores_Delete_Registro " & crtTexto(txtCRC.Text)
 
             If Not InserirAtualizaRegistro(ConexaoFuncoesDados, sSQL, Configuracoes.Config.TemWEB) Then
                 'Se o delete falhar, sai da função
