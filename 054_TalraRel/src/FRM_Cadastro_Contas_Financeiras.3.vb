@@ -629,7 +629,7 @@ Partial Public Class FRM_Cadastro_Contas_Financeiras
                 Else
 
                     Row = GridView2.GetSelectedRows()(0)
-                    VarCorrente = GridView2.GetRowCellDisplayText(Row - 1, "IdContaFinanceira")
+                    VarCorrente = GridView2.GetRowCellDisplayText(Row - 1, "Código Conta")
 
                     SelecionaRegistro(VarCorrente, False)
                     GridView2.FocusedRowHandle = Row - 1
