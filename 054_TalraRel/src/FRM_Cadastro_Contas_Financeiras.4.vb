@@ -184,6 +184,8 @@ Partial Public Class FRM_Cadastro_Contas_Financeiras
     Private Sub txtCpfCnpj_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCpfCnpj.Leave
         If String.IsNullOrWhiteSpace(txtCpfCnpj.Text) Then Exit Sub
         Dim CpfCnpj As String = txtCpfCnpj.Text.Replace(".", "").Replace("-", "").Replace("/", "")
+        Dim valorCpfCnpj As Decimal
+        If Not Decimal.TryParse(CpfCnpj, valorCpfCnpj) Then Exit Sub
         If CpfCnpj.Length <= 11 Then
             txtCpfCnpj.Text = Convert.ToDecimal(CpfCnpj).ToString("000\.000\.000\-00")
         Else
@@ -216,14 +218,15 @@ Partial Public Class FRM_Cadastro_Contas_Financeiras
     ''' Reformats only once the digits reach 11 (individual) or more (company), e.g. 12345678901
     ''' becomes 123.456.789-01 and 12345678000190 becomes 12.345.678/0001-90. Assigning Text raises
     ''' this handler again, but the digits are the same, so it produces the same string. Any
-    ''' character other than digits and the three separators makes Convert.ToDecimal throw, and this
-    ''' handler has no Try.
+    ''' character other than digits and the three separators leaves the text as typed.
     ''' </summary>
     Private Sub txtCpfCnpj_TextChanged(sender As Object, e As EventArgs) Handles txtCpfCnpj.TextChanged
         ' While Delete or Backspace is held, the text is left as typed so a removed separator is
         ' not put straight back by reformatting.
         If excluindo Then Exit Sub
         Dim CpfCnpj As String = txtCpfCnpj.Text.Replace(".", "").Replace("-", "").Replace("/", "")
+        Dim valorCpfCnpj As Decimal
+        If Not Decimal.TryParse(CpfCnpj, valorCpfCnpj) Then Exit Sub
         ' Twelve or thirteen digits are padded with leading zeros into the company mask. Past
         ' fourteen digits, the extra digits widen the first group.
         If CpfCnpj.Length > 11 Then
