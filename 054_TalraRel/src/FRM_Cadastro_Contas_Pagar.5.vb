@@ -10,7 +10,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
     Private Function BotaoExcluir() As Boolean
         Dim BolContaImportada As Boolean
         Dim StrRetorno As String
-        Dim StrRetorno2 As String
+        Dim StrRetorno2 As String = ""
         BotaoExcluir = False
         Try
             ' Records flagged as not editable are refused before any other check.
@@ -51,7 +51,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
                     Next
                     ' Mid drops the trailing ", " from the list built above, so "12, 15, " becomes
                     ' "12, 15" in the message.
-                    If MontaMsgBox("Este documento foi pago em lote, se exclui-lo, o pagamento das contas de controle " & Mid(StrRetorno2, 1, StrRetorno2.Length - 2) & " serao cancelados, continuar ?", 5, ClassesMisterChefNet.Configuracoes.Config.paf_nome) = vbNo Then : BotaoExcluir = False : Exit Function : End If
+                    If MontaMsgBox("Este documento foi pago em lote, se exclui-lo, o pagamento das contas de controle " & Mid(StrRetorno2, 1, Math.Max(0, StrRetorno2.Length - 2)) & " serao cancelados, continuar ?", 5, ClassesMisterChefNet.Configuracoes.Config.paf_nome) = vbNo Then : BotaoExcluir = False : Exit Function : End If
                 Else
                     Call MontaMsgBox("Registro nao encontrado no livro caixa, o saldo nao sera recalculado !", 2, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
                     ' No cash-book entry was found, so this skips both the reason prompt and
@@ -282,7 +282,7 @@ ApCadastro:
                     txtBuscaRapida.Size = New System.Drawing.Size(192, 21)
                     txtBuscaRapida2.Enabled = False
                 Case 2
-                    txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.Letras
+                    txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.Valor
                     txtBuscaRapida.MaxLength = 8
                     txtBuscaRapida.EnterTab = Controles.TextoNumerico.SimNao.Sim
                     txtBuscaRapida.Size = New System.Drawing.Size(192, 21)
