@@ -67,6 +67,8 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
 
                 SelecionaRegistro(txtNumeroControle.Text, False)
 
+                RetornoPagamento = True
+
             End If
 
         Catch ex As Exception
@@ -79,7 +81,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
     Private Function CancelaPagamento() As Boolean
         Dim RetornoPagamento As Boolean
         Dim Retorno As String
-        Dim Reclas As String
+        Dim Reclas As String = ""
 
         RetornoPagamento = False
 
@@ -170,7 +172,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
 
                 ' Mid drops the trailing ", " from the list. For example, "12, 15, " becomes "12,
                 ' 15". Any answer other than 7 goes on with the batch reversal.
-                If FuncoesDados.MontaMsgBox("Este documento foi pago em lote, se cancelar, o pagamento das contas de controle " & Mid(Reclas, 1, Reclas.Length - 2) & " tambem serao cancelados, continuar ?", 5, Config.paf_nome) <> 7 Then
+                If FuncoesDados.MontaMsgBox("Este documento foi pago em lote, se cancelar, o pagamento das contas de controle " & Mid(Reclas, 1, Math.Max(Reclas.Length - 2, 0)) & " tambem serao cancelados, continuar ?", 5, Config.paf_nome) <> 7 Then
                 Else
                     RetornoPagamento = False
                     Exit Function
