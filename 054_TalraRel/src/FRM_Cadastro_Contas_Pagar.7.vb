@@ -26,7 +26,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
             Cursor.Current = Cursors.WaitCursor
             FrmEvento()
             Dim DataAgora As Date
-            If Trim(txtDataVcto.Text) = "" Then
+            If Trim(txtDataEmissao.Text) = "" Then
                 DataAgora = Now.Date
             Else
                 DataAgora = txtDataEmissao.Text
