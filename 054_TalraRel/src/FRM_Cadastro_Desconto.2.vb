@@ -480,7 +480,7 @@ Partial Public Class FRM_Cadastro_Desconto
                 Call SelecionaRegistro(txtCodigo.Text, False)
                 Call FrmGridLoad()
                 Call ValidaSubgrupoALL()
-                Exit Function
+                Return True
             Else
                 Call FrmClear()
                 LimpaGridControl(GridControl2)
