@@ -537,8 +537,9 @@ Partial Public Class FRM_Cadastro_Desconto
                 Exit Function
             End If
 
-            ' Focus moves to the row above the removed one. Example: removing row 3 focuses row 2.
-            itemRow = itemRow - 1
+            ' Focus moves to the row above the removed one, or to the first row when the first was
+            ' removed. Example: removing row 3 focuses row 2.
+            itemRow = Math.Max(itemRow - 1, 0)
             GridView1.FocusedRowHandle = itemRow
             SubgrupoCancela = True
         Catch ex As Exception
