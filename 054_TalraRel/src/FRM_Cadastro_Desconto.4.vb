@@ -295,7 +295,7 @@ Partial Public Class FRM_Cadastro_Desconto
 
             If ComCLS.CampoOptional(Config.ConexaoDados, "SELECT * FROM [Estoque] WHERE [Código Produto] = " & crtNumero(txtCodigoProduto.Text) & " AND [Loja] = " & crtNumero(ConfigLoja), Config.TemWEB, False, "Código Produto", "Nome Produto") = False Then
                 MontaMsgBox("Produto não encontrado !", 2, Config.paf_nome)
-                LimpaeFoco(txtCodigo, False)
+                LimpaeFoco(txtCodigoProduto, False)
                 Exit Function
             Else
                 ' Code is set before name on purpose: assigning txtCodigoProduto fires
