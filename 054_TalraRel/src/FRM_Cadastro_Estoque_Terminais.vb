@@ -61,7 +61,7 @@ Partial Public Class FRM_Cadastro_Estoque_Terminais
             LimpaCampos()
             VariavelGravacao = False
             ' Only stocks of the current store are listed.
-            If FuncoesDados.PreencheComboBox(cbEstoque, "SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro] WHERE Loja = " & ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja, "Nome Estoque", "Código Estoque") = False Then Return True
+            If FuncoesDados.PreencheComboBox(cbEstoque, "SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro] WHERE Loja = " & ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja, "Nome Estoque", "Código Estoque") = False Then Return False
             ' Index 0 is "Terminal". Setting it fires SelecionaCriterio, which turns the search
             ' box numeric.
             cBoxPesquisa.SelectedIndex = 0
@@ -290,10 +290,10 @@ Partial Public Class FRM_Cadastro_Estoque_Terminais
             strUPDATE += "," & FuncoesDados.Formata_Texto_Dados(cbPontoProducao.Text) 'Local Produção
             strUPDATE += "," & FuncoesDados.Formata_Numerico_Dados(cbEstoque.SelectedValue) 'Código Estoque
 
-            ' The duplicate check runs again only when terminal, production point or stock differs
+            ' The duplicate check runs again only when terminal or production point differs
             ' from the values SelecionaRegistro loaded. An unchanged record is saved without the
             ' check.
-            If cbEstoque.Text <> _estoqueAuxiliarOriginal Or cbPontoProducao.Text <> _pontoProducaoOriginal Or txtTerminal.Text <> _numeroTerminalOriginal Then
+            If cbPontoProducao.Text <> _pontoProducaoOriginal Or txtTerminal.Text <> _numeroTerminalOriginal Then
                 If VerificaRepetido(txtTerminal.Text, cbPontoProducao.Text, ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja) = False Then txtTerminal.Focus() : Exit Function
             End If
 
