@@ -1079,7 +1079,7 @@ Partial Class FRM_Cadastro_Fornecedor
         Me.txtIE.Foco = Controles.TextoNumerico.TipoGotFocus.Sim
         Me.txtIE.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtIE.ForeColor = System.Drawing.Color.Navy
-        Me.txtIE.Formatacao = Controles.TextoNumerico.TipoFormatacao.Cpf
+        Me.txtIE.Formatacao = Controles.TextoNumerico.TipoFormatacao.Nenhum
         Me.txtIE.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.NormalHighlight
         Me.txtIE.Location = New System.Drawing.Point(8, 44)
         Me.txtIE.MaxLength = 20
