@@ -1210,7 +1210,7 @@ Partial Class FRM_Cadastro_Funcionarios
         Me.txtCPF.Foco = Controles.TextoNumerico.TipoGotFocus.Nenhum
         Me.txtCPF.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCPF.ForeColor = System.Drawing.Color.Navy
-        Me.txtCPF.Formatacao = Controles.TextoNumerico.TipoFormatacao.CNPJ
+        Me.txtCPF.Formatacao = Controles.TextoNumerico.TipoFormatacao.CPF
         Me.txtCPF.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Negrito
         Me.txtCPF.Location = New System.Drawing.Point(8, 40)
         Me.txtCPF.MaxLength = 20
