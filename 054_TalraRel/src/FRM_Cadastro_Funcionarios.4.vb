@@ -443,16 +443,17 @@ Partial Public Class FRM_Cadastro_Funcionarios
 
             If Trim(txtCodigoFuncionario.Text) = "" Then PasswdUpdate = False : Exit Function
 
-            Dim SenhaAlterada As New FRM_Troca_Senha_Funcionario
+            Using SenhaAlterada As New FRM_Troca_Senha_Funcionario
 
-            SenhaAlterada.CodigoFuncionario = txtCodigoFuncionario.Text
-            ' The flag is reset before the modal dialog opens and read after it closes. Only a
-            ' True set by the dialog counts as a change.
-            SenhaAlterada.SenhaAlteradaOk = False
+                SenhaAlterada.CodigoFuncionario = txtCodigoFuncionario.Text
+                ' The flag is reset before the modal dialog opens and read after it closes. Only a
+                ' True set by the dialog counts as a change.
+                SenhaAlterada.SenhaAlteradaOk = False
 
-            SenhaAlterada.ShowDialog()
+                SenhaAlterada.ShowDialog()
 
-            If SenhaAlterada.SenhaAlteradaOk = True Then MsgBox("Senha alterada com sucesso !", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Config.paf_nome) : PasswdUpdate = True
+                If SenhaAlterada.SenhaAlteradaOk = True Then MsgBox("Senha alterada com sucesso !", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Config.paf_nome) : PasswdUpdate = True
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
