@@ -385,15 +385,9 @@ Partial Public Class FRM_Cadastro_Grupo_Subgrupo
                 End If
             End If
 
-            ' The record update and the cascade are sent as two separate executions. If the second
-            ' one fails, the function returns False even though the record itself has already been
-            ' saved.
-            If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, SQL, Config.TemWEB, True, False) Then
-                UpdateRegistro = False
-                Exit Function
-            End If
-
-            FrmEvento()
+            ' The record update and the cascade are sent together in one transaction, so either
+            ' both are saved or neither is.
+            Dim SQLRegistro As String = SQL
 
             ' SQL is reused to collect the follow-up UPDATE statements. Each one starts with a
             ' space, so they can be appended and sent in a single call.
@@ -416,14 +410,14 @@ Partial Public Class FRM_Cadastro_Grupo_Subgrupo
                 SQL = SQL & " UPDATE [Descontos Subgrupos] SET [Subgrupo] = " & crtTexto(Me.txtDescricao.Text) & " WHERE [Subgrupo] = " & crtTexto(TextoOriginal)
             End If
 
-            ' This skips the call when no table used the old name, so an empty batch is never
-            ' sent.
-            If validous Or validobsgs Or validodsgs Then
-                If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, SQL, Config.TemWEB, True, False) Then
-                    UpdateRegistro = False
-                    Exit Function
-                End If
+            ' When no table used the old name, only the record update is sent.
+            SQL = "SET XACT_ABORT ON; BEGIN TRANSACTION; " & SQLRegistro & ";" & SQL & " COMMIT TRANSACTION; SET XACT_ABORT OFF;"
+            If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, SQL, Config.TemWEB, True, False) Then
+                UpdateRegistro = False
+                Exit Function
             End If
+
+            FrmEvento()
 
             UpdateRegistro = True
 
