@@ -107,11 +107,15 @@ Partial Public Class FRM_Cadastro_Grupo_Subgrupo
                     ' The button image is taken from a JPG named after the description. It is
                     ' shown only when that file exists and the entry is visible on the sales
                     ' screen.
+                    Dim imgAnterior As Image = Me.btnTouch.Image
                     If img.Exists And chkExibir.Checked = True Then
-                        Me.btnTouch.Image = Image.FromFile("c:\ms\dravedex\imagens\" & ds.Tables(0).Rows(0).Item("Descrição") & ".jpg")
+                        Using imgArquivo As Image = Image.FromFile("c:\ms\dravedex\imagens\" & ds.Tables(0).Rows(0).Item("Descrição") & ".jpg")
+                            Me.btnTouch.Image = New Bitmap(imgArquivo)
+                        End Using
                     Else
                         Me.btnTouch.Image = Nothing
                     End If
+                    If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
 
                 End If
 
@@ -153,7 +157,9 @@ Partial Public Class FRM_Cadastro_Grupo_Subgrupo
 
             EmBranco(txtDataAtualizacao)
             EmBranco(btnTouch)
+            Dim imgAtual As Image = btnTouch.Image
             btnTouch.Image = Nothing
+            If imgAtual IsNot Nothing Then imgAtual.Dispose()
             EmBranco(lblCodigo)
             EmBranco(txtOrdem)
             EmBranco(txtDescricao)
