@@ -191,7 +191,9 @@ Partial Public Class FRM_Cadastro_Grupo_Subgrupo
             Dim ImageFileName = txtDescricao.Text & ".jpg"
             Arquivo = ProcuraArquivo(ImageFileName, "C:\Ms\MisterChefNet", "jpeg files (*.jpg)|*.jpg")
             If Arquivo <> "" Then
+                Dim imgAnterior As Image = btnTouch.Image
                 btnTouch.Image = Nothing
+                If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
 
                 ' If the old image cannot be deleted, nothing is copied and the button stays
                 ' without an image.
