@@ -199,7 +199,7 @@ Public Class FRM_Cadastro_Integracao_PedidosOnline
         Try
             VariavelGravacao = False
             HabilitaBotoesToolBar()
-            SelecionaRegistro(GUID, True)
+            SelecionaRegistro(txtCodigo.Text, True)
             If ClassesDraveDex.Configuracoes.Config.TemWEB Then
                 GridControl2.DataSource = Nothing
             Else
