@@ -131,7 +131,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
     ''' </summary>
     ''' <returns>True(sucesso) False(falha)</returns>
     Private Function BotaoExcluir() As Boolean
-        Dim controlesContas As String = Nothing
+        Dim controlesContas As String = ""
         Try
             BotaoExcluir = False
 
