@@ -63,7 +63,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             BtGravaRegistro(False)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
 
     End Sub
@@ -74,7 +74,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             BotaoExcluir()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
 
     End Sub
@@ -104,7 +104,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             CompensaRegistroUM(True)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
 
 
@@ -118,7 +118,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             CompensaRegistroMultiplo()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
 
     End Sub
@@ -178,7 +178,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             FuncoesDados.ExportaRelatoriosExcel(GridControl1, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosGradeLivroCaixa.xls", "Arquivos Excel (*.xls)|*.xls")
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
 
     End Sub
