@@ -996,7 +996,9 @@ Public Class FRM_Cadastro_Livro_Caixa_Formas_Pgto
 
             SelecionaRegistro(CodigoProximo, False)
 
-            GridView2.FocusedRowHandle = Row + 1
+            Row = Row + 1
+
+            GridView2.FocusedRowHandle = Row
 
         Catch ex As Exception
 
