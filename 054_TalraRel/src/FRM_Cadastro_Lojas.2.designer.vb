@@ -1197,7 +1197,7 @@ Partial Class FRM_Cadastro_Lojas
         Me.txtIE.Foco = Controles.TextoNumerico.TipoGotFocus.MudarCorGotFocus
         Me.txtIE.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtIE.ForeColor = System.Drawing.Color.Navy
-        Me.txtIE.Formatacao = Controles.TextoNumerico.TipoFormatacao.CPF
+        Me.txtIE.Formatacao = Controles.TextoNumerico.TipoFormatacao.Alfa
         Me.txtIE.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
         Me.txtIE.Location = New System.Drawing.Point(8, 120)
         Me.txtIE.MaxLength = 20
