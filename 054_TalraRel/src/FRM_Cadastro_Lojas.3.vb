@@ -107,6 +107,8 @@ Partial Public Class FRM_Cadastro_Lojas
 
             Next certificado
 
+            store.Close()
+
             cbNFe_Certificado.DataSource = certsLista
 
             frmClear()
