@@ -95,8 +95,11 @@ Partial Public Class FRM_Cadastro_Lojas
             Else
                 SQL = "UPDATE [configurações geral] SET [simples estadual] = 0"
             End If
-            ' The result is ignored, so a failure here still returns True.
-            DBUtil.QueryExecuteBD(Config.ConexaoDados, SQL, Config.TemWEB)
+            ' A failure here is reported and the function returns False.
+            If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, SQL, Config.TemWEB) Then
+                MsgBox("Falha ao atualizar o simples estadual!", MsgBoxStyle.Critical, Config.paf_nome)
+                atualiza = False
+            End If
 
             ' REPLICACAO MIX
             If Config.Config_MultiLojas_Replicacao_Por_Mix Then
@@ -126,8 +129,9 @@ Partial Public Class FRM_Cadastro_Lojas
             End If
 
         Catch ex As Exception
-            ' An exception after the store update leaves the return value True. One raised earlier
-            ' leaves it False.
+            ' Any exception hides the wait label and leaves the return value False.
+            atualiza = False
+            Me.lblAguarde.Visible = False
             MsgBox(ex.Message)
         End Try
 
