@@ -150,29 +150,6 @@ Partial Public Class FRM_Cadastro_Lojas
 
             If Not frmValida() Then Return False : Exit Function
 
-            ' SerieNfe holds the series to compare with; any difference in the typed series starts
-            ' the reset below.
-            If SerieNfe <> txtNFe_Num_Serie.Text Then
-                Dim sSql As String
-                Dim blnSucessoNum_NF_Atual As Boolean = True
-                For q = 1 To 2
-                    ' When the series differs from SerieNfe, the identity of [Nº NFe Atual] is
-                    ' reseeded to 0 and the table is emptied, and this pair runs twice. Any failed
-                    ' statement ends the function, which then returns False.
-                    sSql = "DBCC CHECKIDENT('Nº NFe Atual', RESEED, 0)"
-                    If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, sSql, False, True, False) Then
-                        blnSucessoNum_NF_Atual = False : Exit Function
-                    End If
-
-                    sSql = "DELETE FROM  [Nº NFe Atual]"
-                    If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, sSql, False, True, False) Then
-                        blnSucessoNum_NF_Atual = False : Exit Function
-                    End If
-                Next
-
-                If Not blnSucessoNum_NF_Atual Then Return False : Exit Function
-            End If
-
             ' The number is checked only while its field is editable, and only when the number or
             ' the series differs from Num_NFe_Atual or Num_Serie_Atual. Non-numeric text makes
             ' Convert.ToInt64 throw, which shows the message and returns False.
@@ -218,6 +195,29 @@ Partial Public Class FRM_Cadastro_Lojas
             If MsgBox("Gravar esta ficha?", vbYesNo + vbQuestion, Config.paf_nome) = vbNo Then
                 Return False : Exit Function
             End If
+
+            ' SerieNfe holds the series to compare with; any difference in the typed series starts
+            ' the reset below.
+            If SerieNfe <> txtNFe_Num_Serie.Text Then
+                Dim sSql As String
+                Dim blnSucessoNum_NF_Atual As Boolean = True
+                For q = 1 To 2
+                    ' When the series differs from SerieNfe, the identity of [Nº NFe Atual] is
+                    ' reseeded to 0 and the table is emptied, and this pair runs twice. Any failed
+                    ' statement ends the function, which then returns False.
+                    sSql = "DBCC CHECKIDENT('Nº NFe Atual', RESEED, 0)"
+                    If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, sSql, False, True, False) Then
+                        blnSucessoNum_NF_Atual = False : Exit Function
+                    End If
+
+                    sSql = "DELETE FROM  [Nº NFe Atual]"
+                    If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, sSql, False, True, False) Then
+                        blnSucessoNum_NF_Atual = False : Exit Function
+                    End If
+                Next
+
+                If Not blnSucessoNum_NF_Atual Then Return False : Exit Function
+            End If
             If Not atualiza() Then
                 Return False : Exit Function
             Else
@@ -256,6 +256,7 @@ Partial Public Class FRM_Cadastro_Lojas
                 End If
             Catch ex As Exception
                 MsgBox("Não é possivel excluir lojas com combos cadastrados!")
+                Return False
             End Try
 
             ' In web mode the list is not reloaded after deleting; the form and the grid are just
@@ -277,7 +278,9 @@ Partial Public Class FRM_Cadastro_Lojas
                     If GridView2.RowCount = 1 Then
                         rowNumber = 0
                         GridView2.FocusedRowHandle = 0
-                        Exit Function
+                        excluiu = GridView2.GetRowCellDisplayText(rowNumber, "Código Loja")
+                        seleciona(excluiu, False)
+                        txtBuscaRapida.Focus() : Return True
                     Else
                         ' With no rows left, the form is cleared.
                         frmClear()
