@@ -67,7 +67,7 @@ Partial Public Class FRM_Cadastro_Lojas
             rowNumber = GridView2.GetSelectedRows(0)
             seleciona(GridView2.GetRowCellDisplayText(rowNumber - 1, "Código Loja"), False)
             GridView2.FocusedRowHandle = rowNumber - 1
-            anterior = False
+            anterior = True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -341,15 +341,17 @@ Partial Public Class FRM_Cadastro_Lojas
         End Try
     End Sub
     Private Sub cbContabilista_KeyDown(sender As Object, e As KeyEventArgs) Handles cbContabilista.KeyDown
-        ' This runs on every key pressed in cbContabilista, not only Enter. It inserts when adding
+        ' This runs only when Enter is pressed in cbContabilista. It inserts when adding
         ' a new store and saves otherwise.
-        Util.Formulario.evento()
-        If inserindo Then
-            insereClique()
-            e.Handled = False
-        Else
-            botaoGravar()
-            e.Handled = False
+        If e.KeyCode = Keys.Enter Then
+            Util.Formulario.evento()
+            If inserindo Then
+                insereClique()
+                e.Handled = False
+            Else
+                botaoGravar()
+                e.Handled = False
+            End If
         End If
     End Sub
     Private Sub cbCRT_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbCRT.SelectedIndexChanged
