@@ -1271,26 +1271,27 @@ Public Class FRM_Cadastro_Observacao_Pedido
             Comando2 += FuncoesDados.Formata_Numerico_Dados(ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja)
             Comando2 += "," & FuncoesDados.Formata_Texto_Dados("")
 
-            Dim cnn As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
-            Dim cmd As New SqlClient.SqlCommand(Comando2, cnn)
-            Dim rs As SqlClient.SqlDataReader
+            Using cnn As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
+                Dim cmd As New SqlClient.SqlCommand(Comando2, cnn)
+                Dim rs As SqlClient.SqlDataReader
 
-            cnn.Open()
+                cnn.Open()
 
-            rs = cmd.ExecuteReader
+                rs = cmd.ExecuteReader
 
-            While rs.Read
-                ' Carrega False skips the rights check's follow-ups, the duplicate check and the
-                ' grid reload for each row, because the list was just cleared and the grid is
-                ' reloaded once after the loop.
-                If IncluirSubgrupo(rs("Subgrupo"), False) = False Then
-                    IncluirTodosSubgrupos = False
-                    Exit Function
-                End If
-            End While
+                While rs.Read
+                    ' Carrega False skips the rights check's follow-ups, the duplicate check and the
+                    ' grid reload for each row, because the list was just cleared and the grid is
+                    ' reloaded once after the loop.
+                    If IncluirSubgrupo(rs("Subgrupo"), False) = False Then
+                        IncluirTodosSubgrupos = False
+                        Exit Function
+                    End If
+                End While
 
-            rs.Close()
+                rs.Close()
             cnn.Close()
+            End Using
 
             If ModoCarregamentoGrade2() = False Then
                 IncluirTodosSubgrupos = False
