@@ -1548,6 +1548,7 @@ Public Class FRM_Cadastro_Perfil_Usuario
         Try
 
             ' Shared return slots are cleared so values from an earlier lookup do not carry over.
+            FuncoesDados.ComCLS.Retorno1 = ""
             FuncoesDados.ComCLS.Retorno2 = ""
             FuncoesDados.ComCLS.Retorno3 = ""
             FuncoesDados.ComCLS.Retorno4 = ""
