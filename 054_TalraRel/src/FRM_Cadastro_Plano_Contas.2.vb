@@ -568,7 +568,8 @@ Partial Public Class FRM_Cadastro_Plano_Contas
             End If
 
             ' Each insert gets a fresh GUID.
-            If Not ComCLS.PlanoContaInsert(Config.ConexaoDados, System.Guid.NewGuid.ToString, txtNomePlano.Text, Config.ConfigUsuarioNome, txt1ou2.Text, txtEsperado.Text, False, Config.TemWEB, cbGrupoDRE.Text) Then
+            arzGUID = System.Guid.NewGuid.ToString
+            If Not ComCLS.PlanoContaInsert(Config.ConexaoDados, arzGUID, txtNomePlano.Text, Config.ConfigUsuarioNome, txt1ou2.Text, txtEsperado.Text, False, Config.TemWEB, cbGrupoDRE.Text) Then
 
                 Return False
 
