@@ -539,7 +539,7 @@ Partial Public Class FRM_Cadastro_Plano_Contas
                 ' After a link the chosen account leaves the list, so the list shrinks by one.
                 ' When the last item was selected, the index steps back. For example, with 5 items
                 ' and index 4 selected, index 3 is reselected from the 4 that remain.
-                If indice + 1 = cbPlanos2.Items.Count Then
+                If indice + 1 = cbPlanos2.Items.Count And NumeroPlano = 1 Then
                     indice -= 1
                 End If
 
@@ -688,8 +688,8 @@ Partial Public Class FRM_Cadastro_Plano_Contas
                 PlanoDelete2 = True
                 Exit Function
             End If
-            ' After the unlink, focus moves up one row. For example, removing row 2 focuses row 1.
-            arzRow -= 1
+            ' After the unlink, focus moves up one row, or stays on row 0. For example, removing row 2 focuses row 1.
+            If arzRow > 0 Then arzRow -= 1
             GridView1.FocusedRowHandle = arzRow
             PlanoDelete2 = True
 
