@@ -166,6 +166,7 @@ Partial Public Class FRM_Cadastro_Portaria
 
 
             'Limpa foto
+            If pboxFoto.Image IsNot Nothing Then pboxFoto.Image.Dispose()
             pboxFoto.Image = Nothing
 
             'Edit
@@ -472,7 +473,10 @@ Partial Public Class FRM_Cadastro_Portaria
                     'ingresso gerado
                     If arzGerado Then
                         'Carrega historico do ingresso gerado
-                        If Not ComCLS.ProcuraCampoBD5("Código Produto", "Nome Produto", "Preço", "", "", Config.ConexaoDados, "SELECT * FROM [Movimentação] WHERE [Mesa] = " & C_numCampo(txtCartao.Text, False) & " AND [Gerado] = 1", False) Then Return False
+                        If Not ComCLS.ProcuraCampoBD5("Código Produto", "Nome Produto", "Preço", "", "", Config.ConexaoDados, "SELECT * FROM [Movimentação] WHERE [Mesa] = " & C_numCampo(txtCartao.Text, False) & " AND [Gerado] = 1", False) Then
+                            Call LimpaeFoco(txtCartao, True)
+                            Return False
+                        End If
 
                         txtIngressoGerado.Text = ComCLS.Retorno1
 
