@@ -60,6 +60,7 @@ Partial Public Class FRM_Cadastro_Portaria
                 Me.txtFidelidade.Text = Configuracoes.Config.ClienteNumeroCFG
                 FrmEvento()
                 CarregaFidelidade(True)
+                Resposta = True
                 Return Resposta
             End If
 
@@ -173,7 +174,9 @@ Partial Public Class FRM_Cadastro_Portaria
                 ' deleted first so the path only ever holds this scan.
                 _device.AcquiredImages.Last.Save("c:\ms\dravedex\foto.jpg")
 
-                Dim FotoNova As Bitmap = New Bitmap(_device.AcquiredImages.Last.GetAsBitmap)
+                Dim FotoOriginal As Image = _device.AcquiredImages.Last.GetAsBitmap
+                Dim FotoNova As Bitmap = New Bitmap(FotoOriginal)
+                FotoOriginal.Dispose()
                 ' Both paths resize to a fixed 214x214 square without keeping the aspect ratio, so
                 ' a 640x480 frame is scaled by about 0.33 horizontally and 0.45 vertically and
                 ' looks stretched.
@@ -192,6 +195,10 @@ Partial Public Class FRM_Cadastro_Portaria
                 ' The picture box gets its own copy of the resized bitmap, so it does not share
                 ' the bitmap that was drawn into here.
                 pboxFoto.Image = New Bitmap(NovaFotoRedimensionada) ' carregar imagem no Pbox
+                GraphResize.Dispose()
+                FotoNova.Dispose()
+                NovaFotoRedimensionada.Dispose()
+                ms.Dispose()
                 pboxFoto.SizeMode = PictureBoxSizeMode.StretchImage
                 pboxFoto.Visible = True
                 GridControl1.Visible = False
@@ -239,6 +246,7 @@ Partial Public Class FRM_Cadastro_Portaria
             _imageCount = 0
 
             ' Open the device manager.
+            _deviceManager.Close()
             _deviceManager.Open()
 
             ' If the source manager is successfully opened.
@@ -561,12 +569,13 @@ Partial Public Class FRM_Cadastro_Portaria
 
         ' File.Copy without the overwrite flag throws if the target exists, so the old photo is
         ' deleted first.
-        If System.IO.File.Exists("c:\ms\dravedex\foto.jpg") Then
+        Dim MesmoArquivo As Boolean = String.Equals(Path.GetFullPath(Foto), Path.GetFullPath("c:\ms\dravedex\foto.jpg"), StringComparison.OrdinalIgnoreCase)
+        If Not MesmoArquivo AndAlso System.IO.File.Exists("c:\ms\dravedex\foto.jpg") Then
             Kill("c:\ms\dravedex\foto.jpg")
         End If
 
         Try
-            System.IO.File.Copy(Foto, "c:\ms\dravedex\foto.jpg")
+            If Not MesmoArquivo Then System.IO.File.Copy(Foto, "c:\ms\dravedex\foto.jpg")
         Catch ex As Exception
             MsgBox("Não foi possivel copiar o arquivo!", MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
             Exit Sub
@@ -583,13 +592,18 @@ Partial Public Class FRM_Cadastro_Portaria
             GraphResize.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic 'configurar interpola??o
             'fazer redesenho da imagem e coloc?-la na nova
             GraphResize.DrawImage(Image1, New Rectangle(0, 0, Nova_foto_redimensionada.Width, Nova_foto_redimensionada.Height))
+            Image1.Dispose()
+            GraphResize.Dispose()
 
             ' string que ira guardar a imagem em formato Stream (cadeia de bytes)
             Dim ms As New MemoryStream()
 
             Nova_foto_redimensionada.Save(ms, Imaging.ImageFormat.Jpeg) ' formato Jpeg ? adotado pelo Sitema Fidelidade.
 
+            ClearPictureBox()
             pboxFoto.Image = New Bitmap(Nova_foto_redimensionada) ' carregar imagem no Pbox
+            Nova_foto_redimensionada.Dispose()
+            ms.Dispose()
             pboxFoto.Visible = True
             GridControl1.Visible = False
 
