@@ -342,7 +342,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 MsgBox("Formato inválido: Para o Tipo do Item selecionado é obrigatório o preenchimento do campo NCM !", 48, Config.paf_nome)
                 LimpaeFoco(UcDadosFiscais1.txtNCM, False)
                 GoTo fim
-            ElseIf Not (Len(UcDadosFiscais1.txtNCM.Text) = 2 Or Len(UcDadosFiscais1.txtNCM.Text) = 8) Then
+            ElseIf UcDadosFiscais1.txtNCM.Text <> "" AndAlso Not (Len(UcDadosFiscais1.txtNCM.Text) = 2 Or Len(UcDadosFiscais1.txtNCM.Text) = 8) Then
                 OutlookPanelFiscal.Collapsed = True
                 MsgBox("Formato inválido: NCM do item deve conter 2 ou 8 digitos!", 48, Config.paf_nome)
                 LimpaeFoco(UcDadosFiscais1.txtNCM, False)
@@ -550,9 +550,9 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             'Validação formato preenchimento Código Serviço Abrasf
             If Not SeVazio(UcDadosFiscais1.txtCodigoServicoAbrasf.Text) Then
-                ' The pattern is not anchored, so any text containing ##.## passes, for example
-                ' "14.01" and also "A14.015".
-                Dim regex As New System.Text.RegularExpressions.Regex("\d{2}\.\d{2}")
+                ' The pattern is anchored, so only text of the exact form ##.## passes, for
+                ' example "14.01" but not "A14.015".
+                Dim regex As New System.Text.RegularExpressions.Regex("^\d{2}\.\d{2}$")
                 If Not regex.IsMatch(UcDadosFiscais1.txtCodigoServicoAbrasf.Text) Then
                     OutlookPanelFiscal.Collapsed = True
                     MsgBox("Código do Serviço da ABRASF está em formato incorreto!" & vbNewLine & "Formato (##.##) onde # é um número de 0 a 9.", MsgBoxStyle.Exclamation, Config.paf_nome)
