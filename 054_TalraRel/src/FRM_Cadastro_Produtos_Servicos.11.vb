@@ -356,8 +356,11 @@ fim:
             If Config.TemWEB Then
                 GridControl2.DataSource = Nothing
                 FrmErase()
+                ret = True
                 GoTo fim
             End If
+
+            linha = GridView2.FocusedRowHandle
 
             If Not GradePreenche() Then : ret = False : GoTo fim : End If
 
@@ -366,11 +369,11 @@ fim:
             ' When the delete leaves the grid empty, only the form is cleared.
             If GridView2.RowCount = 0 Then : FrmErase()
             Else
-                text = GridView2.GetRowCellDisplayText(text, "Código Produto")
+                text = GridView2.GetRowCellDisplayText(linha, "Código Produto")
                 If text = "" Then
-                    text = GridView2.RowCount - 1
-                    text = GridView2.GetRowCellDisplayText(text, "Código Produto")
-                    GridView2.FocusedRowHandle = text
+                    linha = GridView2.RowCount - 1
+                    text = GridView2.GetRowCellDisplayText(linha, "Código Produto")
+                    GridView2.FocusedRowHandle = linha
                 End If
 
                 SelecionaRegistro(text, False)
