@@ -265,6 +265,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 SelecionaRegistro(GridView2.GetRowCellDisplayText(linha, "Código Produto"), False)
             End If
         Catch ex As Exception
+            FuncoesDados.FrmCloseProporção()
             MsgBox(ex.Message)
         Finally
             ' The Finally block restores the cursor after an error or after the normal end of the
