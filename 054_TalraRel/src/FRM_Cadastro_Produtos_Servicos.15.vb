@@ -33,7 +33,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             Cursor = Cursors.WaitCursor
 
-            Dim conecta As New SqlConnection(ConexaoDados)
+            Using conecta As New SqlConnection(ConexaoDados)
             ' Only products shown on the menu, with a sector, from the current store are exported.
             ' A NULL sector also fails setor<>'', so those rows are excluded too. Ordering by code
             ' keeps the file lines ascending.
@@ -58,11 +58,17 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Dim codigoeansemx As Long
             cabecalho = ""
 
-            ' The fields are declared outside the loop and only reassigned when their column is
-            ' not null, so a null column carries over the previous row's value.
+            ' The fields are declared outside the loop and reset at the start of each row, so a
+            ' null column leaves a blank or zero value.
             While reader.Read
 
                 If Not IsDBNull(reader("Código Produto")) Then
+                    dsc_produto = Formata_Texto_Fixo("", 25, 1)
+                    dsc_setor = Formata_Texto_Fixo("", 25, 1)
+                    cod_referencia = Formata_Texto_Fixo("", 50, 1)
+                    validade1 = Formata_Texto_Fixo("", 5, 1)
+                    fator_conversao = Formata_Numero_Fixo(0, 3, 0)
+                    preco = CDbl(0).ToString("0000.00")
                     If Not IsDBNull(reader("Nome Produto")) Then
                         ' Mid cuts the name to 25 characters before it is given its fixed width.
                         dsc_produto = Formata_Texto_Fixo(Mid(reader("Nome Produto"), 1, 25), 25, 1)
@@ -133,11 +139,9 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             If Not Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\TXITENS.TXT", cabecalho) = True Then
                 MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\TXITENS.TXT", MsgBoxStyle.Critical, paf_nome)
             Else
-
+                MsgBox("Arquivo C:\MS\MISTERCHEFNET\TXITENS.TXT gravado com sucesso.", MsgBoxStyle.Information, paf_nome)
             End If
-
-            MsgBox("Arquivo C:\MS\MISTERCHEFNET\TXITENS.TXT gravado com sucesso.", MsgBoxStyle.Information, paf_nome)
-
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -161,7 +165,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             Cursor = Cursors.WaitCursor
 
-            Dim conecta As New SqlConnection(ConexaoDados)
+            Using conecta As New SqlConnection(ConexaoDados)
             Dim comando As New SqlCommand("Select * from Estoque Where [Não Exibir no Cardápio]=0 and setor<>'' and loja=@loja order by [código produto]", conecta)
             comando.Parameters.AddWithValue("@loja", ConfigLoja)
 
@@ -187,6 +191,12 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             While reader.Read
 
                 If Not IsDBNull(reader("Código Produto")) Then
+                    dsc_produto = Formata_Texto_Fixo("", 22, 1)
+                    dsc_setor = Formata_Texto_Fixo("", 12, 1)
+                    cod_referencia = Formata_Texto_Fixo("", 50, 1)
+                    validade1 = Formata_Texto_Fixo("", 5, 1)
+                    fator_conversao = Formata_Numero_Fixo(0, 3, 0)
+                    preco = CDbl(0).ToString("00000.00")
                     If Not IsDBNull(reader("Nome Produto")) Then
                         dsc_produto = Formata_Texto_Fixo(Mid(reader("Nome Produto"), 1, 22), 22, 1)
                     End If
@@ -247,16 +257,21 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Cursor = Cursors.Default
 
 
+            Dim gravado As Boolean = True
             If Not Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\CADTXT.txt", cabecalho) = True Then
                 MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\CADTXT.txt", MsgBoxStyle.Critical, paf_nome)
+                gravado = False
             End If
 
             If Not Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\SETORTXT.txt", cabecalho2) = True Then
                 MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\SETORTXT.txt", MsgBoxStyle.Critical, paf_nome)
+                gravado = False
             End If
 
-            MsgBox("Arquivos C:\MS\MISTERCHEFNET\CADTXT.TXT e C:\MS\MISTERCHEFNET\SETORES.TXT gravados com sucesso.", MsgBoxStyle.Information, paf_nome)
-
+            If gravado Then
+                MsgBox("Arquivos C:\MS\MISTERCHEFNET\CADTXT.TXT e C:\MS\MISTERCHEFNET\SETORES.TXT gravados com sucesso.", MsgBoxStyle.Information, paf_nome)
+            End If
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -287,7 +302,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
 
             Cursor = Cursors.WaitCursor
-            Dim conecta As New SqlConnection(ConexaoDados)
+            Using conecta As New SqlConnection(ConexaoDados)
             Dim comando As New SqlCommand("Select * from Estoque Where [Não Exibir no Cardápio]=0 and setor<>'' and loja=@loja order by [código produto]", conecta)
             comando.Parameters.AddWithValue("@loja", ConfigLoja)
 
@@ -315,6 +330,13 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             While reader.Read
 
                 If Not IsDBNull(reader("Código Produto")) Then
+                    dsc_produto = Formata_Texto_Fixo("", 20, 1)
+                    dsc_setor = Formata_Texto_Fixo("", 25, 1)
+                    cod_referencia = Formata_Texto_Fixo("", 50, 1)
+                    validade1 = Formata_Texto_Fixo("", 5, 1)
+                    familia = Formata_Numero_Fixo(0, 2, 0)
+                    fator_conversao = Formata_Numero_Fixo(0, 3, 0)
+                    preco = CDbl(0).ToString("000000.00")
                     If Not IsDBNull(reader("Nome Produto")) Then
                         dsc_produto = Formata_Texto_Fixo(Mid(reader("Nome Produto"), 1, 20), 20, 1)
                     End If
@@ -365,9 +387,8 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                     codigoeansemx = Convert.ToInt64(c_double(reader("Código Produto")))
 
                     If Len(CStr(codigoeansemx).Trim) <= 4 Then
-                        cabecalho = cabecalho & "0102" & dsc_unidade & cod_produto & Replace(preco, ",", "") & fator_conversao & dsc_produto & Space(25) & cod_referencia & Space(50) & Space(50) & Space(50) & Space(50) & ComCLS.PulaLinhaImpressao
-                        ' Space-separated fields follow, led by the RF flag chosen above.
-                        cabecalho = cabecalho & respRF & " " & cod_produto & " " & dsc_unidade & " " & dsc_produto & " " & Replace(preco, ",", "") & " " & fator_conversao & " " & validade1 & " " & familia & " " & dsc_setor
+                        ' Space-separated fields, led by the RF flag chosen above.
+                        cabecalho = cabecalho & respRF & " " & cod_produto & " " & dsc_unidade & " " & dsc_produto & " " & Replace(preco, ",", "") & " " & fator_conversao & " " & validade1 & " " & familia & " " & dsc_setor & ComCLS.PulaLinhaImpressao
                     End If
                 End If
 
@@ -378,10 +399,10 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             If Not Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\PRODUTOS.TXT", cabecalho) = True Then
                 MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT", MsgBoxStyle.Critical, paf_nome)
+            Else
+                MsgBox("Arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT gravado com sucesso.", MsgBoxStyle.Information, paf_nome)
             End If
-
-            MsgBox("Arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT gravado com sucesso.", MsgBoxStyle.Information, paf_nome)
-
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
