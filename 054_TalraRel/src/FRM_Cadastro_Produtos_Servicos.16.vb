@@ -43,7 +43,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             ' A product can leave a secondary stockroom only when its quantity there is zero.
             ' Otherwise the user is told to transfer it or zero it by inventory first.
-            If GridView4.GetRowCellDisplayText(GridView4.FocusedRowHandle, "Quantidade Estoque") > 0 Then
+            If GridView4.GetRowCellDisplayText(GridView4.FocusedRowHandle, "Quantidade Estoque") <> 0 Then
                 MsgBox("Quantidade do produto maior que zero, não é possível remover do estoque auxiliar!" & Chr(13) & "Para isso transfira sua quantidade para o estoque central ou faça um inventário deixando sua quantidade igual a zero!", MsgBoxStyle.Exclamation, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
                 Exit Function
             End If
@@ -126,7 +126,8 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 End If
             End If
         Catch ex As Exception
-
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
