@@ -64,7 +64,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 Dim strSQL As String = ""
                 ' TOP limits the list to the licensed number of stores. For example, a licence
                 ' for 3 offers only the three lowest store codes the user may access. The
-                ' default store is left out.
+                ' current store is left out.
                 strSQL = "SELECT DISTINCT TOP " & Licenca_Multilojas_QTDE
                 strSQL &= " Lojas.[Código Loja]"
                 strSQL &= " FROM Lojas"
@@ -72,7 +72,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 strSQL &= " ON Lojas.[Código Loja] = loja_usuario.loja"
                 ' Only stores linked to the current user in loja_usuario can be offered.
                 strSQL &= " WHERE (loja_usuario.usuario = " & Config.ConfigUsuarioCodigo & ")"
-                strSQL &= " AND Lojas.[Código Loja] <> " & ComCLS.ConfigLojaPadrao
+                strSQL &= " AND Lojas.[Código Loja] <> " & ClasseFuncoesGerais.ConfigLoja
                 strSQL &= " ORDER BY "
                 strSQL &= "     Lojas.[Código Loja]"
 
@@ -254,8 +254,8 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                     Exit Function
                 End If
 
-                ' These values are declared outside the row loop. Only the three service
-                ' fields are cleared for each product.
+                ' These values are declared outside the row loop. The three service fields,
+                ' the revenue nature code and the happy hour flag are cleared for each product.
                 Dim mExibirComoHappyHour As Boolean = False
                 Dim mCodigoNaturezaReceita As String = ""
                 Dim mCodServicoAbrasf As String = ""
@@ -376,7 +376,9 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                     Dim mCodigoExportacao As String
 
                     ' These are cleared on each row so that a product whose source columns are
-                    ' null does not get the previous product's service data.
+                    ' null does not get the previous product's values.
+                    mCodigoNaturezaReceita = ""
+                    mExibirComoHappyHour = False
                     mCodServicoAbrasf = Nothing
                     mIndicadorExigibilidadeISS = Nothing
                     mIndicadorIncentivoFiscal = False
@@ -1079,7 +1081,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                     End If
 
                     If IsDBNull(DsEstoque.Tables(0).Rows(n2).Item("CodigoExportacao")) Then
-                        mCodigoExportacao = False
+                        mCodigoExportacao = ""
                     Else
                         mCodigoExportacao = DsEstoque.Tables(0).Rows(n2).Item("CodigoExportacao")
                     End If
@@ -1256,6 +1258,8 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
                         If Not IsDBNull(DsCombo.Tables(0).Rows(n2).Item("ValorDesconto")) Then
                             ValorDesconto = DsCombo.Tables(0).Rows(n2).Item("ValorDesconto")
+                        Else
+                            ValorDesconto = 0
                         End If
 
 
@@ -1276,9 +1280,13 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                         Sql = Sql & "Insert into [Combo] (Codigo, CodigoLoja, Descricao, ValorDesconto, DataAtualizacao, Operador) Values (" & nc & "," & mCodLoja & "," & Texto.banco(Descricao, 0, False) & "," & Replace(Conversoes.Converters.C_decCampo(ValorDesconto), ",", ".") & "," & Conversoes.Converters.Formata_DataHora_Dados_ST(DateTime.Now) & "," & Texto.banco(ClassesMisterChefNet.Configuracoes.Config.ConfigUsuarioNome, 0, False) & ")"
                         Sql = Sql & " SET IDENTITY_INSERT [Combo] OFF "
 
-                        ' The result of the combo insert is not checked, so a failed row does
-                        ' not stop the copy.
-                        DBUtil.QueryExecuteBD(Config.ConexaoDados, Sql, Config.TemWEB, True, False)
+                        ' A failed combo insert switches the constraints back on and stops the
+                        ' copy.
+                        If DBUtil.QueryExecuteBD(Config.ConexaoDados, Sql, Config.TemWEB, True, False) = False Then
+                            ComCLS.HabilitarDesabilitarConstraintTabela(True, mConnect)
+                            FrmCloseProporção()
+                            Return False
+                        End If
 
                         ComCLS.HabilitarDesabilitarConstraintTabela(True, mConnect)
 
@@ -1691,12 +1699,12 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                         FrmEvento()
 
                         Dim objFidelidadeMensagemSaldo As New FidelidadeMensagem
-                        ' CStr throws on DBNull, so every message part must be filled in the
-                        ' source store, or the copy ends in the outer Catch.
-                        objFidelidadeMensagemSaldo.PrimeiraParteMensagem = CStr(dsFidelidadeMensagemSaldo.Tables(0).Rows(n2).Item("PrimeiraParteMensagem"))
-                        objFidelidadeMensagemSaldo.SegundaParteMensagem = CStr(dsFidelidadeMensagemSaldo.Tables(0).Rows(n2).Item("SegundaParteMensagem"))
-                        objFidelidadeMensagemSaldo.TerceiraParteMensagem = CStr(dsFidelidadeMensagemSaldo.Tables(0).Rows(n2).Item("TerceiraParteMensagem"))
-                        objFidelidadeMensagemSaldo.MensagemRodape = CStr(dsFidelidadeMensagemSaldo.Tables(0).Rows(n2).Item("MensagemRodape"))
+                        ' An empty message part in the source store is copied as an empty
+                        ' text.
+                        objFidelidadeMensagemSaldo.PrimeiraParteMensagem = dsFidelidadeMensagemSaldo.Tables(0).Rows(n2).Item("PrimeiraParteMensagem").ToString()
+                        objFidelidadeMensagemSaldo.SegundaParteMensagem = dsFidelidadeMensagemSaldo.Tables(0).Rows(n2).Item("SegundaParteMensagem").ToString()
+                        objFidelidadeMensagemSaldo.TerceiraParteMensagem = dsFidelidadeMensagemSaldo.Tables(0).Rows(n2).Item("TerceiraParteMensagem").ToString()
+                        objFidelidadeMensagemSaldo.MensagemRodape = dsFidelidadeMensagemSaldo.Tables(0).Rows(n2).Item("MensagemRodape").ToString()
                         ' The message is saved under the target store code.
                         objFidelidadeMensagemSaldo.CodigoLoja = LojasEscolhidas(n1).CodigoLoja
 
