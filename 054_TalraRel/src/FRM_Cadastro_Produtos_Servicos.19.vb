@@ -324,6 +324,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
         End If
 
       Catch ex As Exception
+        Retorno = False
         MsgBox(ex.Message, vbOKOnly)
       End Try
 
