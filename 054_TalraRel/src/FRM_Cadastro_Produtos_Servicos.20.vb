@@ -27,8 +27,8 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
     '+MULTILOJAS 20/04/2015 agora aqui verifica se pode ter inserido toda as lojas, ou seja a variavel retorno boleana
     Private Function ReplicarInsertPorLojas() As Boolean
-        ' Starts as True and becomes False only when the marketing insert fails. Update and insert
-        ' results do not change it.
+        ' Starts as True and becomes False when the stock insert or the marketing insert fails, or
+        ' when an exception is caught. Update results do not change it.
         Dim retorno As Boolean = True
         Try
             Dim bProdutoMarca As Boolean
@@ -73,7 +73,10 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 If FuncoesDados.ComCLS.CampoOptional(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, cSQL, ClassesMisterChefNet.Configuracoes.Config.TemWEB, False, "Nome Produto") Then
                     ComandoAtualizarMultilojas(RsMultilojas.Tables(0).Rows(i)("Código Loja").ToString)
                 Else
-                    ComandoInserirMultilojas(RsMultilojas.Tables(0).Rows(i)("Código Loja").ToString)
+                    If ComandoInserirMultilojas(RsMultilojas.Tables(0).Rows(i)("Código Loja").ToString) = False Then
+                        retorno = False
+                        Exit For
+                    End If
 
                     ' Groups and subgroups live in the same table and are told apart by the
                     ' literal 'GRUPO' or 'SUBGRUPO' in the [GRUPO] column. Single quotes in the
@@ -112,8 +115,9 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
         Catch Ex As Exception
             ' Any exception, including one raised inside ComandoInserirMultilojas, ends the loop
             ' and is shown in a message box without being rethrown. The function then returns
-            ' whatever retorno held at that point, so stores after the failing one are skipped.
+            ' False, and stores after the failing one are skipped.
             MsgBox(Ex.Message)
+            retorno = False
         End Try
         Return retorno
     End Function
