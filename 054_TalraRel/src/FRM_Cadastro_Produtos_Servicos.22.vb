@@ -557,7 +557,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             SQL = SQL & "[ExibirComoAdicional] = " & C_boolCampo(chkExibiComoAdicional.Checked) & ","
         End If
 
-        If ReadConfig("Produto", "ExibirComoAdicional", "1") = "1" Then
+        If ReadConfig("Produto", "ExibirComoHappyHour", "1") = "1" Then
             Gravar = True
             SQL = SQL & "[ExibirComoHappyHour] = " & C_boolCampo(chkExibirHappyHour.Checked) & ","
         End If
