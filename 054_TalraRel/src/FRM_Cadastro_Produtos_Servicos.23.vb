@@ -113,6 +113,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
         Catch ex As Exception
 
             MsgBox(ex.Message)
+            ReplicarDeletePorLojas = False
 
         End Try
 
