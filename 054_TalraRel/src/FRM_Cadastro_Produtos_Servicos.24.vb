@@ -28,7 +28,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
         ' holds only the supplier's name.
         If ComCLS.RetornaDataSet(Configuracoes.Config.ConexaoDados,
                                  "Select 1 From EstoqueFornecedores WHERE [CodigoLoja_FK] = " & C_numCampo(ClasseFuncoesGerais.ConfigLoja) & " AND [CodigoFornecedor_FK] = " & C_numCampo(txtFornecedor.Tag.ToString) &
-                                 " AND [CodigoReferencia] = '" & txtCodigoReferencia.text.Replace("'", "''") & "'", Configuracoes.Config.TemWEB).Tables(0).Rows.Count > 0 Then
+                                 " AND [CodigoReferencia] = '" & txtCodigoReferencia.text.Replace(" ", "").Replace("'", "''") & "'", Configuracoes.Config.TemWEB).Tables(0).Rows.Count > 0 Then
             MessageBox.Show("Já existe este código de referência cadastrado para este fornecedor.", "Pririro MisterChef", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
@@ -38,7 +38,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
         Try
             ' The stored code has spaces removed and quotes doubled. The duplicate check above
-            ' compares the text without removing spaces.
+            ' compares the text the same way.
             ds = ComCLS.RetornaDataSet(Configuracoes.Config.ConexaoDados, "Execute EstoqueFornecedor_Insert " & C_numCampo(txtCodigoProduto.text) & "," & C_numCampo(ClasseFuncoesGerais.ConfigLoja) & "," & C_numCampo(txtFornecedor.Tag.ToString) & ",'" & txtCodigoReferencia.text.Replace(" ", "").Replace("'", "''") & "'", Configuracoes.Config.TemWEB)
 
         Catch ex As Exception
@@ -85,9 +85,10 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Next
 
         Catch ex As Exception
-            ' A failure is only logged, with no message to the user. Deletes already done for
+            ' A failure is logged and shown to the user. Deletes already done for
             ' earlier stores are kept, and the grid is still reloaded below.
             ComCLS.cErro.GravaLogErro(ex, Me, ex.ToString)
+            MessageBox.Show("Problemas ao excluir registro.", "Pririro MisterChef", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
         CarregaFornecedores()
