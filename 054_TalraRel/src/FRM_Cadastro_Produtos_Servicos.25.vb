@@ -41,11 +41,12 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
 
             ClassesDraveDex.BancoDados.Util.DBUtil.QueryExecuteBD(ConexaoFuncoesDados, comando,
-                                                                       ClassesDraveDex.Configuracoes.Config.TemWEB, True, False)
+                                                                       ClassesDraveDex.Configuracoes.Config.TemWEB, False, True)
         Catch ex As Exception
-            ' Failures are logged and swallowed here, so callers carry on and reload and clear the
-            ' form even when the insert did not happen.
-            ComCLS.cErro.GravaLogErro(ex, Me, ex.ToString, True)
+            ' Failures, a failed insert included, are logged and raised again here, so callers
+            ' show them and stop before they reload and clear the form.
+            ComCLS.cErro.GravaLogErro(ex, Me, ex.ToString)
+            Throw
         End Try
     End Sub
 
@@ -83,7 +84,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             limparCOFINS()
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, ex.ToString, True)
         End Try
     End Sub
 
