@@ -1,5 +1,6 @@
 Imports System.Data.SqlClient
 Imports System.Threading
+Imports System.Runtime.InteropServices
 Imports DevExpress.XtraGrid.Views.Grid
 Imports GalreVia
 Imports ClassesDraveDex
@@ -156,7 +157,9 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
         gerenciadorAsync.InvokeAsync(Sub()
 
                                          Dim App As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application
-                                         Dim MyBook As Microsoft.Office.Interop.Excel.Workbook = App.Workbooks.Open(fileName)
+                                         Dim MyBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
+                                         Try
+                                         MyBook = App.Workbooks.Open(fileName)
 
                                          For Each sheet In MyBook.Sheets
                                              Dim MySheet As Microsoft.Office.Interop.Excel.Worksheet = CType(sheet, Microsoft.Office.Interop.Excel.Worksheet)
@@ -177,8 +180,14 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                                              End If
 
                                          Next
-                                         MyBook.Close()
-                                         App.Quit()
+                                         Finally
+                                             If MyBook IsNot Nothing Then
+                                                 MyBook.Close()
+                                                 If Marshal.IsComObject(MyBook) Then Marshal.ReleaseComObject(MyBook)
+                                             End If
+                                             App.Quit()
+                                             If Marshal.IsComObject(App) Then Marshal.ReleaseComObject(App)
+                                         End Try
 
                                          ' This message is reached only when no row threw an
                                          ' exception.
@@ -214,13 +223,13 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Throw New ArgumentException(String.Format("Produto código {0} não encontrado", codigoProduto))
         End If
 
-        ' The cell must convert to text in dd.MM.yyyy form. Passing IsDate is not enough, because
-        ' ParseExact throws FormatException on any other layout.
-        Dim inicioVigencia = DateTime.ParseExact(CStr(MyValues(1, 13).Value), "dd.MM.yyyy", System.Threading.Thread.CurrentThread.CurrentCulture)
+        ' A real date cell is used as is. Otherwise the cell must convert to text in dd.MM.yyyy
+        ' form. Passing IsDate is not enough, because ParseExact throws FormatException on any other layout.
+        Dim inicioVigencia As Date = If(TypeOf MyValues(1, 13).Value Is Date, CDate(MyValues(1, 13).Value), DateTime.ParseExact(CStr(MyValues(1, 13).Value), "dd.MM.yyyy", System.Threading.Thread.CurrentThread.CurrentCulture))
         Dim fimVigencia As Date? = Nothing
         ' A blank or non-date end cell leaves the end date empty, and it is sent as NULL.
         If Not String.IsNullOrWhiteSpace(CStr(MyValues(1, 14).Text)) AndAlso IsDate(MyValues(1, 14).Value) Then
-            fimVigencia = DateTime.ParseExact(CStr(MyValues(1, 14).Value), "dd.MM.yyyy", System.Threading.Thread.CurrentThread.CurrentCulture)
+            fimVigencia = If(TypeOf MyValues(1, 14).Value Is Date, CDate(MyValues(1, 14).Value), DateTime.ParseExact(CStr(MyValues(1, 14).Value), "dd.MM.yyyy", System.Threading.Thread.CurrentThread.CurrentCulture))
         End If
 
         ' Each tax can produce two entries from one row, one PERCENTUAL and one VALOR. An entry is
