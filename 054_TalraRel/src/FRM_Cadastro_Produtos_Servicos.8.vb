@@ -130,20 +130,20 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                     Try
                         gcAdicional.DataSource = ComCLS.RetornaDataSet(Config.ConexaoDados, "Execute Adicional_Select " & C_numCampo(Codigo, False) & "," & C_numCampo(ClasseFuncoesGerais.ConfigLoja, False), Config.TemWEB, True).Tables(0)
                     Catch ex As Exception
-
+                        gcAdicional.DataSource = Nothing
                     End Try
 
                     Try
                         gcFornecedores.DataSource = ComCLS.RetornaDataSet(Config.ConexaoDados, "Execute EstoqueFornecedor_Select " & C_numCampo(Codigo, False) & "," & C_numCampo(ClasseFuncoesGerais.ConfigLoja, False), Config.TemWEB, True).Tables(0)
                     Catch ex As Exception
-
+                        gcFornecedores.DataSource = Nothing
                     End Try
 
                     Try
                         gcItensHappyHour.DataSource = ComCLS.RetornaDataSet(Config.ConexaoDados, "Execute ProdutoHappyHour_Select " & C_numCampo(Codigo, False) & "," & C_numCampo(ClasseFuncoesGerais.ConfigLoja, False), Config.TemWEB, True).Tables(0)
 
                     Catch ex As Exception
-
+                        gcItensHappyHour.DataSource = Nothing
                     End Try
 
                     If (Not IsDBNull(TabelaSel.Tables(0).Rows(0)("Pesável"))) Then
