@@ -22,7 +22,9 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             ' Carrega a imagem sem travar o arquivo original
             Using filmeStream = New FileStream(nomeArquivoOriginal, FileMode.Open, FileAccess.Read)
-                imagemProduto = System.Drawing.Bitmap.FromStream(filmeStream)
+                Using imagemOriginal = System.Drawing.Image.FromStream(filmeStream)
+                    imagemProduto = New Bitmap(imagemOriginal)
+                End Using
             End Using
 
             If botao Then
