@@ -261,6 +261,8 @@ Public Class FRM_Cadastro_Regiao
                 For linha = 0 To GridView2.RowCount - 1
                     If GridView2.GetRowCellDisplayText(linha, "NOME_REGIAO") = txtNome.Text Then
                         GridView2.FocusedRowHandle = linha
+                        Row = linha
+                        SelecionaRegistro(GridView2.GetRowCellDisplayText(linha, "CODIGO_REGIAO"), False)
                         Exit For
                     End If
                 Next
@@ -336,9 +338,14 @@ Public Class FRM_Cadastro_Regiao
 
             i = FuncoesDados.ComCLS.CarregaDropGrid(ClassesDraveDex.Configuracoes.Config.ConexaoDados, "Execute Regiao_Seleciona_NOME " & FuncoesDados.Formata_Texto_Dados(txtNome.Text), "", False)
 
-            ' The threshold is more than one row, so a single match is allowed. This lets a record
-            ' keep its own name when saved.
-            If Not i Is Nothing And i.Rows.Count > 1 Then
+            ' A single match is allowed only when the stored name of this record already equals the
+            ' new name. This lets a record keep its own name when saved.
+            Dim bOutroRegistro As Boolean = False
+            If Not i Is Nothing AndAlso i.Rows.Count = 1 Then
+                Dim rsAtual As DataSet = FuncoesDados.ComCLS.RetornaDataSet(ClassesDraveDex.Configuracoes.Config.ConexaoDados, "Execute Regiao_Seleciona_Registro " & FuncoesDados.Formata_Texto_Dados(txtCodigo.Text), ClassesDraveDex.Configuracoes.Config.TemWEB, True)
+                bOutroRegistro = rsAtual.Tables(0).Rows.Count = 0 OrElse StrComp(Trim(Convert.ToString(rsAtual.Tables(0).Rows(0).Item("NOME_REGIAO"))), Trim(txtNome.Text), CompareMethod.Text) <> 0
+            End If
+            If Not i Is Nothing AndAlso (i.Rows.Count > 1 Or bOutroRegistro) Then
                 MsgBox("Já existe uma região cadastrada com esse nome!", MsgBoxStyle.Exclamation, ClassesDraveDex.Configuracoes.Config.paf_nome)
                 FuncoesDados.LimpaeFoco(txtNome, False)
                 Exit Function
