@@ -252,6 +252,7 @@ Partial Public Class FRM_Cadastro_Ruas
                     End If
                 End If
             End If
+            FinalizaGravacao = True
         Catch ex As Exception
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
