@@ -666,7 +666,7 @@
         Me.ColunaDesconto.DisplayFormat.FormatString = "###,##0.00"
         Me.ColunaDesconto.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ColunaDesconto.FieldName = "Desconto"
-        Me.ColunaDesconto.GroupFormat.FormatString = "###.###,0.00"
+        Me.ColunaDesconto.GroupFormat.FormatString = "###,##0.00"
         Me.ColunaDesconto.GroupFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ColunaDesconto.Name = "ColunaDesconto"
         Me.ColunaDesconto.OptionsColumn.AllowEdit = False
