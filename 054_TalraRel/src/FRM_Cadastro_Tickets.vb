@@ -477,7 +477,7 @@ Public Class FRM_Cadastro_Tickets
 
     ''' <summary>
     ''' Two-step button: the first call enters entry mode, the call made during entry mode validates
-    ''' and saves. Only the empty-field checks run here.
+    ''' and saves. The empty-field and discount ceiling checks run here.
     ''' </summary>
     Private Function BotaoInserir() As Boolean
 
@@ -487,6 +487,12 @@ Public Class FRM_Cadastro_Tickets
 
                 '*** Verifica se todos os campos obrigatórios estão preenchidos ***
                 If Not Me.VerificaCamposObrigatorio Then Exit Function
+
+                If C_dblCampo(FormataPreco(Me.txtDescontoOperadora.Text)) > C_dblCampo("100") Then
+                    MsgBox("O valor do desconto não pode ser maior que 100% !", MsgBoxStyle.Exclamation, Config.paf_nome)
+                    LimpaeFoco(Me.txtDescontoOperadora, False)
+                    Exit Function
+                End If
 
                 '*** Insere registro e pega o Codigo Gerado Localmente ***
                 If Not InserirRegistro() Then Exit Function
@@ -572,7 +578,7 @@ Public Class FRM_Cadastro_Tickets
             '*** Verifica se todos os campos obrigatórios estão preenchidos ***
             If Not Me.VerificaCamposObrigatorio Then Exit Function
 
-            ' The ceiling is applied only on update. E.g. "100,00" passes and "100,01" is
+            ' The ceiling is applied on insert and update. E.g. "100,00" passes and "100,01" is
             ' rejected.
             If C_dblCampo(FormataPreco(Me.txtDescontoOperadora.Text)) > C_dblCampo("100") Then
                 MsgBox("O valor do desconto não pode ser maior que 100% !", MsgBoxStyle.Exclamation, Config.paf_nome)
