@@ -267,6 +267,8 @@ Public Class FRM_Cadastro_TimesFutebol
             VariavelGravacao = False
             HabilitaBotoesToolBar()
 
+            nomeTimeSelecionado = txtNomeTime.Text
+
             ' In web mode the grid is emptied and the function returns at once.
             If ClassesMisterChefNet.Configuracoes.Config.TemWEB Then
 
@@ -391,9 +393,9 @@ Public Class FRM_Cadastro_TimesFutebol
 
         Try
 
-            ' Deletes by the name currently in the text box, not by nomeTimeSelecionado.
+            ' Deletes by the name as it was loaded (nomeTimeSelecionado), not by the text box.
             Dim strDelete As String = String.Format("Execute TimesFutebol_Excluir {0}, {1}", _
-                                                    Util.Texto.banco(txtNomeTime.Text, 0, False), _
+                                                    Util.Texto.banco(nomeTimeSelecionado, 0, False), _
                                                     Util.Numero.banco(numeroLoja, False))
 
             If (Not ComCLS.DeletaRegistro(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, strDelete, Config.TemWEB)) Then
@@ -762,7 +764,7 @@ Public Class FRM_Cadastro_TimesFutebol
             End If
 
             'Pergunta se deseja mesmo excluir o registro
-            If MontaMsgBox("Deseja excluir o time: " & txtNomeTime.Text & "?", vbYesNo, Config.paf_nome) = vbNo Then
+            If MontaMsgBox("Deseja excluir o time: " & nomeTimeSelecionado & "?", vbYesNo, Config.paf_nome) = vbNo Then
 
                 BotaoExcluir = False
 
@@ -779,8 +781,7 @@ Public Class FRM_Cadastro_TimesFutebol
             End If
 
             ' Replication must run before the grid reload below. DeleteRegistro takes the name
-            ' from txtNomeTime, and SelecionaRegistro or LimpaCampos overwrite that box
-            ' afterwards.
+            ' from nomeTimeSelecionado, and SelecionaRegistro overwrites it afterwards.
             If (Licenca_Multilojas = True) Then
 
                 ' Excluir os Registros no Banco de Dados.
