@@ -100,12 +100,12 @@ Partial Public Class FRM_Cadastro_Tipo_Nota_CFOP
                 Exit Function
             End If
 
-            sreturn = False
+            sreturn = True
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
-
+        Return sreturn
     End Function
 
     Private Function UpdateRegistro() As Boolean
@@ -135,7 +135,7 @@ Partial Public Class FRM_Cadastro_Tipo_Nota_CFOP
                 VerifTipoNota = Convert.ToInt16(TABELA_ID_FECHAMENTO.Rows(Contador).Item(0))
             Next
             If TemTipo = False Then
-                TABELA_ID_FECHAMENTO = ComCLS.CarregaDropGrid(Config.ConexaoDados, "IF EXISTS (SELECT * FROM TIPONF_CFOP)SELECT  MAX(ID_TIPO_NOTA) + 1 FROM TIPONF_CFOP  GROUP BY ID_TIPO_NOTA ELSE SELECT 1 AS ID_TIPO_NOTA", "", False)
+                TABELA_ID_FECHAMENTO = ComCLS.CarregaDropGrid(Config.ConexaoDados, "IF EXISTS (SELECT * FROM TIPONF_CFOP)SELECT  MAX(ID_TIPO_NOTA) + 1 FROM TIPONF_CFOP ELSE SELECT 1 AS ID_TIPO_NOTA", "", False)
                 For Contador = 0 To TABELA_ID_FECHAMENTO.Rows.Count - 1
                     ROW_ID_FECHAMENTO = TABELA_ID_FECHAMENTO.Rows(Contador)
                     VerifTipoNota = Convert.ToInt16(ROW_ID_FECHAMENTO.Item(0))
