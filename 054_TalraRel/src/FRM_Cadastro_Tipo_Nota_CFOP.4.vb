@@ -73,7 +73,7 @@ Partial Public Class FRM_Cadastro_Tipo_Nota_CFOP
 
                 ' A missing or empty CFOP, or a disabled combo, leaves no selection (-1) instead
                 ' of the first item.
-                If Not (IsDBNull(DsMov.Tables(0).Rows(0).Item("COD_CFOP_TRIB"))) And DsMov.Tables(0).Rows(0).Item("COD_CFOP_TRIB") <> String.Empty And cBoxCFOPTrib.Enabled Then
+                If Not (IsDBNull(DsMov.Tables(0).Rows(0).Item("COD_CFOP_TRIB"))) AndAlso DsMov.Tables(0).Rows(0).Item("COD_CFOP_TRIB") <> String.Empty AndAlso cBoxCFOPTrib.Enabled Then
                     cBoxCFOPTrib.SelectedIndex = SelecionaItem(cBoxCFOPTrib, DsMov.Tables(0).Rows(0).Item("COD_CFOP_TRIB"))
                 Else
                     cBoxCFOPTrib.SelectedIndex = -1
@@ -162,7 +162,7 @@ Partial Public Class FRM_Cadastro_Tipo_Nota_CFOP
                     txtCstPIS.Text = Convert.ToString(DsMov.Tables(0).Rows(0).Item("CST_PIS"))
                 End If
 
-                If Not (IsDBNull(DsMov.Tables(0).Rows(0).Item("TipoCalculoPIS"))) And cBoxTipoDocumento.Items.Count > 0 Then
+                If Not (IsDBNull(DsMov.Tables(0).Rows(0).Item("TipoCalculoPIS"))) And cbTipoCalculoPIS.Items.Count > 0 Then
                     cbTipoCalculoPIS.SelectedItem = Convert.ToString(DsMov.Tables(0).Rows(0).Item("TipoCalculoPIS"))
                 End If
 
