@@ -240,7 +240,7 @@ Partial Public Class FRM_Cadastro_Tipo_Nota_CFOP
                     AdicionaEntrada()
                     AdicionaSaida()
                 Case Else
-                    If UCase(cBoxTipoDocumento.SelectedText) = "SAÍDA" Then
+                    If cBoxTipoDocumento.SelectedItem.ValueMember = 1 Then
                         AdicionaSaida()
                     Else
                         AdicionaEntrada()
