@@ -160,7 +160,7 @@ Partial Public Class FRM_Cadastro_Ultima_Z
             ' SE TIVER WEB NÃO PRECISA RECARREGAR A GRADE 
             If Configuracoes.Config.TemWEB = True Then
                 Me.GridControl2.DataSource = Nothing
-                GoTo Finaliza
+                RetFuncao = True : GoTo Finaliza
             End If
             If FrmGrade() = False Then RetFuncao = False : GoTo Finaliza
             If GridView2.RowCount Then
@@ -173,6 +173,7 @@ Partial Public Class FRM_Cadastro_Ultima_Z
                     End If
                 Next
             End If
+            RetFuncao = True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
