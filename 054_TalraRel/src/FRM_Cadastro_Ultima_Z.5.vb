@@ -46,6 +46,8 @@ Partial Public Class FRM_Cadastro_Ultima_Z
                 Exit Function
             End If
 
+            InsertReturn = True
+
 
             FrmNullo()
             FrmEvento()
@@ -55,7 +57,7 @@ Partial Public Class FRM_Cadastro_Ultima_Z
             If MsgBox("Deseja cadastrar outro registro ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Config.paf_nome) = vbNo Then
                 FinalizaGravacao()
                 LimpaeFoco(txtBuscaRapida, False)
-                Exit Function
+                Return InsertReturn
             End If
 
             FrmNullo()
@@ -65,7 +67,7 @@ Partial Public Class FRM_Cadastro_Ultima_Z
             If Config.TemWEB Then
                 GridControl2.DataSource = Nothing
                 LimpaeFoco(txtDataMovimento, False)
-                Exit Function
+                Return InsertReturn
             End If
 
             FrmGrade()
@@ -75,6 +77,7 @@ Partial Public Class FRM_Cadastro_Ultima_Z
             MsgBox(ex.Message)
         End Try
 
+        Return InsertReturn
     End Function
 
     Private Function BotaoCancela() As Boolean
@@ -139,11 +142,13 @@ Partial Public Class FRM_Cadastro_Ultima_Z
                 Exit Function
             End If
 
+            SaveReturn = True
+
             If Config.TemWEB Then
                 FrmClear()
                 GridControl2.DataSource = Nothing
                 LimpaeFoco(txtBuscaRapida, False)
-                Exit Function
+                Return SaveReturn
             End If
 
             FrmGrade()
@@ -153,6 +158,8 @@ Partial Public Class FRM_Cadastro_Ultima_Z
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
+
+        Return SaveReturn
     End Function
 
     Private Function BotaoExcluir() As Boolean
@@ -292,7 +299,8 @@ Partial Public Class FRM_Cadastro_Ultima_Z
 
             ' Focus moves only after the record has loaded, so a failed load leaves the grid on
             ' the row that is still shown in the form.
-            GridView2.FocusedRowHandle = arzRow + 1
+            arzRow = arzRow + 1
+            GridView2.FocusedRowHandle = arzRow
 
             ProximoRegistro = True
 
@@ -325,7 +333,8 @@ Partial Public Class FRM_Cadastro_Ultima_Z
                 Exit Function
             End If
 
-            GridView2.FocusedRowHandle = (arzRow - 1)
+            arzRow = arzRow - 1
+            GridView2.FocusedRowHandle = arzRow
 
             AnteriorRegistro = True
 
