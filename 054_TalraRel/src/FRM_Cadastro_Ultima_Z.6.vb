@@ -168,7 +168,7 @@ Partial Public Class FRM_Cadastro_Ultima_Z
                     ' Entries are generated only when no ledger row matches this ECF series,
                     ' movement date, register number and a final Z counter one below txtCRZ. For
                     ' CRZ 120 the lookup is for 119. A non-numeric txtCRZ makes the subtraction
-                    ' throw, and the empty Catch swallows it with no message.
+                    ' throw, and the Catch shows an error message.
                     If FuncoesDados.ComCLS.CampoOptional(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "SELECT [Contador Z Final] FROM [Livros Fiscais] WHERE [Nº Serie ECF] = " & Util.Texto.banco(txtNumeroSerieECF.Text, 0, False) & " AND [Contador Z Final] = " & Util.Numero.banco(txtCRZ.Text - 1, False) & " AND [Data Movimento] = " & Util.Data.banco(txtDataMovimento.Text, False) & " AND [Nº Caixa] = " & Util.Numero.banco(txtNumeroCaixa.Text, False), ClassesMisterChefNet.Configuracoes.Config.TemWEB, False, "Contador Z Final") = False Then
                         ' The procedure takes the Z counter, the store configuration, the ECF
                         ' series and the movement date, in that order. A False result means the
@@ -186,6 +186,7 @@ Partial Public Class FRM_Cadastro_Ultima_Z
             End If
 
         Catch ex As Exception
+            MsgBox("Erro ao gerar Livros fiscais: " & ex.Message, MsgBoxStyle.Critical, ClassesMisterChefNet.Configuracoes.Config.paf_aplicativo)
         End Try
     End Sub
 End Class
