@@ -142,6 +142,7 @@ Public Class FRM_Cadastro_Unidade
             GridView2.FocusedRowHandle = linha
             lista = True
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Function
 
@@ -218,17 +219,19 @@ Public Class FRM_Cadastro_Unidade
             gravando = False
             habilita()
             txtSigla.ReadOnly = True
+            Dim codigo_ As String = lblCodigo.Text
 
             seleciona(0)
 
             If lista() = False Then finalizaGravando = False : Exit Function
             If GridView2.RowCount <> 0 Then
                 For i As Integer = 0 To GridView2.RowCount - 1
-                    If GridView2.GetRowCellDisplayText(i, "id") = lblCodigo.Text Then
+                    If GridView2.GetRowCellDisplayText(i, "id") = codigo_ Then
                         GridView2.FocusedRowHandle = i
                         Exit For
                     End If
                 Next
+                seleciona(GridView2.GetRowCellDisplayText(GridView2.FocusedRowHandle, "id"))
             End If
 
         Catch ex As Exception
@@ -488,6 +491,7 @@ Public Class FRM_Cadastro_Unidade
             If Id_ = "" Then Exit Sub
             seleciona(Id_)
             GridView2.FocusedRowHandle = linha + 1
+            linha = linha + 1
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
