@@ -176,8 +176,8 @@ Public Class FRM_Calendario_Aniversarios
     Private Sub LiberaTudo()
         Try
             btnFiltrar.Enabled = True
-            txtDataBusca1.Enabled = True
-            txtDataBusca2.Enabled = True
+            txtDataBusca1.Properties.ReadOnly = False
+            txtDataBusca2.Properties.ReadOnly = False
             cboPesquisa.Enabled = True
             ControleCalendario1.Enabled = True
         Catch ex As Exception
@@ -566,6 +566,7 @@ Public Class FRM_Calendario_Aniversarios
 
         Dim primeiraLinha As Integer
         Dim i As Integer
+        Dim Etiqueta As Integer = 0
         primeiraLinha = 0
         PosEsq = 0 'Estou imprimindo em duas colunas, por isso iniciei em 0 e não -AlturaLinha como nos demais exemplos
         NumRegEtiqueta = 0
@@ -589,10 +590,9 @@ Public Class FRM_Calendario_Aniversarios
                 bkr.BackColor = Color.White
 
 
-                ' The column follows the parity of the grid row index i, not the count of labels
-                ' printed. Even rows start at x = 0; odd rows use the right column set at the end
-                ' of the previous label.
-                If i Mod 2 = 0 Then
+                ' The column follows the parity of the count of labels printed. Even labels start
+                ' at x = 0; odd labels use the right column set at the end of the previous label.
+                If Etiqueta Mod 2 = 0 Then
                     PosEsq = 0
                 End If
 
@@ -623,7 +623,7 @@ Public Class FRM_Calendario_Aniversarios
                 ' The right column starts at 333 + 10 = 343, so the next label sits beside this
                 ' one with a gap of 10.
                 PosEsq = Largura + posicaofrete
-                If i Mod 2 = 1 Then
+                If Etiqueta Mod 2 = 1 Then
                     ' After a right-column row, the next pair starts one label height plus the gap
                     ' lower: 83 + 10 = 93, on top of the inset of 3 already added.
                     primeiraLinha = primeiraLinha + (AlturaLinha + posicaofrete)
@@ -631,6 +631,7 @@ Public Class FRM_Calendario_Aniversarios
                     ' Takes the inset back off so the right-hand label shares this label's top.
                     primeiraLinha = primeiraLinha - Afastamento
                 End If
+                Etiqueta = Etiqueta + 1
 
             End If
 
@@ -704,6 +705,10 @@ Public Class FRM_Calendario_Aniversarios
 
             ' Вызываем метод формирования и показа документа.
             link1.ShowPreviewDialog()
+
+            Dim psListagem As DevExpress.XtraPrinting.PrintingSystem = link1.PrintingSystem
+            link1.Dispose()
+            psListagem.Dispose()
 
         Catch ex As Exception
 
