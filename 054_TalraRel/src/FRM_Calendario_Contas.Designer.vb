@@ -62,7 +62,8 @@
         Me.txtDataBusca1 = New DevExpress.XtraEditors.DateEdit
         Me.txtDataBusca2 = New DevExpress.XtraEditors.DateEdit
         Me.txtDia = New Controles.TextoNumerico
-        Me.Timer1 = New System.Windows.Forms.Timer
+        Me.components = New System.ComponentModel.Container
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel
         Me.cboTodos = New DevExpress.XtraEditors.ComboBoxEdit
