@@ -230,6 +230,8 @@ Partial Public Class FRM_Calendario_Recebimento
             ClickMarcado = True
             btnMenuMarcaDesmarca.Caption = "Marcar Todos"
 
+            FiltraGrade = True
+
             ' When nothing is found the message appears only if ExibirMsg is set. Reloads after an
             ' edit pass False, so an edited row that leaves the range does not raise a prompt.
             If GridView1.RowCount = 0 Then
