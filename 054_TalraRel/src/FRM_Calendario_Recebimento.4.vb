@@ -538,7 +538,7 @@ Partial Public Class FRM_Calendario_Recebimento
             PHF = New PageHeaderFooter(Nothing, FooterArea)
             Figura = PictureBox1.Image
 
-            printableComponentLink1.PageHeaderFooter = bg
+            printableComponentLink1.PageHeaderFooter = PHF
             printableComponentLink1.Margins.Bottom = 70
             printableComponentLink1.Margins.Top = 110
             'Arrumo as margens do documento.
