@@ -241,7 +241,7 @@ Partial Public Class FRM_Calendario_Recebimento
                 MsgBox("Lista sem dados !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
         End Try
     End Sub
 
