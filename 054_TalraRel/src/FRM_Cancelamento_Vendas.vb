@@ -187,9 +187,10 @@ Public Class FRM_Cancelamento_Vendas
                     "valor recebido."
                 Case "3"
                     ' Only the "by process" option lets the user cancel payables and receivables;
-                    ' every other option forces the box off.
+                    ' every other option forces the box off. The box is cleared only when it was
+                    ' disabled, so clicking the same row again keeps the user's choice.
+                    If Not chkCancelarContasPagarReceber.Enabled Then chkCancelarContasPagarReceber.Checked = False
                     chkCancelarContasPagarReceber.Enabled = True
-                    chkCancelarContasPagarReceber.Checked = False
                     Me.txtDescricao.Text = "Obs.: O cancelamento/devolução do valor recebido é feito por " & _
                     "fora do sistema (Ex.: cancelamento na operadora do cartão de crédito). Essa opção " & _
                     "permite cancelar o contas a pagar e a receber do valor recebido, para isso selecione a opção correspondente."
