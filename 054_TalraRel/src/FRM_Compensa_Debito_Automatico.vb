@@ -30,9 +30,9 @@ Public Class FRM_Compensa_Debito_Automatico
         If gvRegistroArquivoRetorno.FocusedRowHandle >= 0 Then
             Dim FocusedRowHandle As Integer = gvRegistroArquivoRetorno.FocusedRowHandle
 
-            ' The cell value is converted implicitly to Integer. When no row is focused,
-            ' NumeroDocumento keeps its previous value.
-            NumeroDocumento = gvRegistroArquivoRetorno.GetRowCellValue(FocusedRowHandle, "UsoDaEmpresa")
+            ' Non-digits are stripped from the cell value before it is converted to Integer. When
+            ' no row is focused, NumeroDocumento keeps its previous value.
+            NumeroDocumento = CInt(rgx.Replace(CStr(gvRegistroArquivoRetorno.GetRowCellValue(FocusedRowHandle, "UsoDaEmpresa")), ""))
         End If
     End Sub
 
@@ -129,6 +129,7 @@ Public Class FRM_Compensa_Debito_Automatico
             ' from the first row.
             gvRegistroCalendarioRecebimento.SetRowCellValue(0, "Compensado", True)
             gvRegistroCalendarioRecebimento.UpdateCurrentRow()
+            registroRecebimento.Compensado = True
 
             ConfirmarOperacao(registroRecebimento.NumeroDocumentoDebitoAutomatico)
 
