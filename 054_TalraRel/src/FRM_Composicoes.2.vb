@@ -193,7 +193,8 @@ Partial Public Class FRM_Composicoes
                      Now, _
                      Config.TemWEB, _
                      chkExibirVenda.Checked) = False Then
-                    ProdutoComposição = True : Exit Function
+                    MsgBox("Erro ao gravar composição !", vbCritical, Config.paf_nome)
+                    Exit Function
                 Else
 
                     ' Same store propagation as for a new item.
@@ -207,7 +208,8 @@ Partial Public Class FRM_Composicoes
                                 Else
                                     If Not ComCLS.ComposiçãoCopia(Config.ConexaoDados, ConfigLoja, txtCodigoComposto.Text, _
                                                    C_numCampo(func.Tables(0).Rows(i)("Código Loja")), txtCodigoComposto.Text, Config.TemWEB, Config.ConfigUsuarioNome) Then
-                                        ProdutoComposição = True : Exit Function
+                                        MsgBox("Erro ao gravar composição para loja & " & C_numCampo(func.Tables(0).Rows(i)("Código Loja")) & " !", MsgBoxStyle.Critical, Config.paf_nome)
+                                        Exit Function
                                     End If
                                 End If
                             End If
