@@ -137,7 +137,7 @@ Partial Public Class FRM_Composicoes
                 If MsgBox("Deseja cancelar o produto atual e carregar o selecionado ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Config.paf_nome) = MsgBoxResult.No Then Exit Sub
             End If
 
-            Call CapturaLinha()
+            If Not CapturaLinha() Then Exit Sub
 
             txtCodigoProduto.Text = ArmazenaCodigoCardapio
 
