@@ -113,7 +113,7 @@ Partial Public Class FRM_Composicoes
                     Exit Sub
                 End If
 
-                txtCodigoProduto.Text = ArmazenaCodigoCardapio
+                txtCodigoComposto.Text = ArmazenaCodigoCardapio
 
                 EncontraProduto(ArmazenaCodigoCardapio, True)
 
@@ -217,6 +217,8 @@ Partial Public Class FRM_Composicoes
     Private Function ValidaFracionado(ByVal parteValorFracionado As String) As Boolean
 
         Dim valorFracionado As Int32
+
+        If InStr(parteValorFracionado, ",") = 0 Then Return False
 
         Dim parteDecimal As Int32 = InStr(parteValorFracionado, ",") + 1
 
