@@ -18,13 +18,14 @@ Partial Public Class FRM_Composicoes
         Try
             CopyComposição(True)
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
     End Sub
     Private Sub btnMenuOperacoesExcluir_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuOperacoesExcluir.ItemClick
         Try
             ComposiçãoDelete()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
     End Sub
 
@@ -74,31 +75,35 @@ Partial Public Class FRM_Composicoes
     Private Function VerificaExisteComposicao(ByVal CodigoProduto As String, ByVal CodigoLojaOrigem As String, ByVal CodigoLojaDestino As String, ByRef Mensagem As String) As Boolean
         Dim strComando As SqlCommand
         Dim ConexaoSQL As SqlConnection
-        Dim rdComposicao As SqlDataReader
+        Dim rdComposicao As SqlDataReader = Nothing
 
         VerificaExisteComposicao = False
 
         ConexaoSQL = New SqlConnection(Config.ConexaoDados)
-        ConexaoSQL.Open()
+        Try
+            ConexaoSQL.Open()
 
-        strComando = New SqlCommand("Execute Composicao_Select " & Util.Conversoes.Converters.crtNumero(CodigoProduto) & "," & Util.Conversoes.Converters.crtNumero(CodigoLojaOrigem), ConexaoSQL)
-        rdComposicao = strComando.ExecuteReader
+            strComando = New SqlCommand("Execute Composicao_Select " & Util.Conversoes.Converters.crtNumero(CodigoProduto) & "," & Util.Conversoes.Converters.crtNumero(CodigoLojaOrigem), ConexaoSQL)
+            rdComposicao = strComando.ExecuteReader
+            VerificaExisteComposicao = rdComposicao.HasRows
 
-        Do While rdComposicao.Read
-            ' The result is reassigned for each ingredient, so it reflects only the last row read;
-            ' a recipe with no rows leaves it False.
-            VerificaExisteComposicao = verificarProdutoLoja(rdComposicao("Código Produto"), CodigoLojaDestino)
-            If Not VerificaExisteComposicao Then
-                produtoComposicao.CodigoLoja = FuncoesDados.C_numCampo(CodigoLojaDestino, False)
-                produtoComposicao.CodigoProduto = FuncoesDados.C_numCampo(rdComposicao("Código Produto"), False)
-                listaComposicaoNaoEncontrada.Add(produtoComposicao)
-                ' Mensagem is ByRef and accumulates one tab-separated line per missing ingredient
-                ' for the caller to write out.
-                Mensagem &= "Loja Destino: " & CodigoLojaDestino & ControlChars.Tab & "Código do Produto: " & FuncoesDados.C_numCampo(rdComposicao("Código Produto"), False) & vbCrLf
-            End If
-        Loop
-
-        If ConexaoSQL.State = ConnectionState.Open Then ConexaoSQL.Close()
+            Do While rdComposicao.Read
+                ' Any ingredient missing in the destination store makes the result False;
+                ' a recipe with no rows leaves it False.
+                If Not verificarProdutoLoja(rdComposicao("Código Produto"), CodigoLojaDestino) Then
+                    VerificaExisteComposicao = False
+                    produtoComposicao.CodigoLoja = FuncoesDados.C_numCampo(CodigoLojaDestino, False)
+                    produtoComposicao.CodigoProduto = FuncoesDados.C_numCampo(rdComposicao("Código Produto"), False)
+                    listaComposicaoNaoEncontrada.Add(produtoComposicao)
+                    ' Mensagem is ByRef and accumulates one tab-separated line per missing ingredient
+                    ' for the caller to write out.
+                    Mensagem &= "Loja Destino: " & CodigoLojaDestino & ControlChars.Tab & "Código do Produto: " & FuncoesDados.C_numCampo(rdComposicao("Código Produto"), False) & vbCrLf
+                End If
+            Loop
+        Finally
+            If rdComposicao IsNot Nothing Then rdComposicao.Close()
+            If ConexaoSQL.State = ConnectionState.Open Then ConexaoSQL.Close()
+        End Try
     End Function
     Public Sub GravaArqComposicao(ByVal Arq As String, ByVal Mensagem As String)
         Dim fs As StreamWriter = Nothing
