@@ -139,7 +139,11 @@ Partial Public Class FRM_Compras_Seleciona_Produto
                 Dim dt = ComCLS.RetornaDataSet(Config.ConexaoDados, "SELECT * FROM [Inventario Pendente] WHERE [Código Produto] = " & crtNumero(ComCLS.Retorno1) & " AND [Loja] = " & crtNumero(ClasseFuncoesGerais.ConfigLoja), Config.TemWEB, True)
                 If dt.Tables(0).Rows.Count > 0 Then
                     Application.DoEvents()
-                    LimpaeFoco(txtQtde, True)
+                    If Campo.Name = "txtCodigoReferencia" Then
+                        LimpaeFoco(txtCodigoReferencia, False)
+                    Else
+                        LimpaeFoco(txtCodigoProduto, False)
+                    End If
                     TemDireito = False
                     AnalisaEnterProduto = False
                     validaInventarioPendente = False
