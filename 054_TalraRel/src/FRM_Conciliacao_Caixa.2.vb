@@ -117,7 +117,7 @@ Partial Public Class FRM_Conciliacao_Caixa
 
         look = TryCast(sender, LookUpEdit)
 
-        Dim display As String = CStr(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, ColPlano1))
+        Dim display As String = Convert.ToString(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, ColPlano1))
 
         ' Choosing a level-2 account on a row with no level-1 account fills in its parent from the
         ' chart of accounts. The open dropdown is then restricted to that parent.
