@@ -116,6 +116,8 @@ Public Class FRM_Conciliacoes_Pendentes
         Catch ex As Exception
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
+        Finally
+            If Not Me.Visible Then Me.Show()
         End Try
 
     End Function
