@@ -135,12 +135,12 @@ Partial Public Class FRM_Consulta_NFe
                     If GridView5.GetRowCellDisplayText(Contador, "Marcar") = "Checked" Then
                         If SelecaoLojaC = "" Then
                             SelecaoLojaC = GridView5.GetRowCellDisplayText(Contador, "Código Loja")
-                            ArmazenaLojaExporta = "LJ" & CDbl(GridView5.GetRowCellDisplayText(Contador, "Código Loja")).ToString("00")
+                            ArmazenaLojaExporta = "LJ" & CDbl(Replace(GridView5.GetRowCellDisplayText(Contador, "Código Loja"), "P.", "")).ToString("00")
                         Else
                             SelecaoLojaC = SelecaoLojaC & "," & GridView5.GetRowCellDisplayText(Contador, "Código Loja")
                             ' Later stores are appended with "," for the procedure and "-" for the
                             ' file name.
-                            ArmazenaLojaExporta = ArmazenaLojaExporta & "-" & CDbl(GridView5.GetRowCellDisplayText(Contador, "Código Loja")).ToString("00")
+                            ArmazenaLojaExporta = ArmazenaLojaExporta & "-" & CDbl(Replace(GridView5.GetRowCellDisplayText(Contador, "Código Loja"), "P.", "")).ToString("00")
                         End If
                     End If
                 Next
@@ -361,10 +361,15 @@ Partial Public Class FRM_Consulta_NFe
 
 #End Region
 
+    Private FocoInicialAplicado As Boolean = False
+
     Private Sub FRM_Consulta_NFe_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            ' Every repaint puts the focus back on the NF-e number field.
-            FuncoesDados.LimpaeFoco(txtNumNFe, False)
+            ' The first paint puts the focus on the NF-e number field.
+            If Not FocoInicialAplicado Then
+                FocoInicialAplicado = True
+                FuncoesDados.LimpaeFoco(txtNumNFe, False)
+            End If
         Catch ex As Exception
 
         End Try
@@ -611,6 +616,8 @@ Partial Public Class FRM_Consulta_NFe
                 End If
 
                 fRet = True
+            Else
+                form.Dispose()
             End If
         Catch ex As Exception
             FuncoesDados.ComCLS.cErro.GravaLogErro(ex, "Cancelamento de NF-e", ex.Message, True)
