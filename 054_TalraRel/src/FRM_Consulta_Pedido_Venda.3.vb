@@ -32,6 +32,12 @@ Partial Public Class FRM_Consulta_Pedido_Venda
 
             gridItens.DataSource = _pedidoRelatorio.Itens
 
+            clmEtiquetaNumeroSerie.Visible = False
+            clmQtd.VisibleIndex = 2
+            clmValor.VisibleIndex = 4
+            clmDesconto.VisibleIndex = 5
+            clmTipoNota.VisibleIndex = 6
+
             Cursor.Current = Cursors.WaitCursor
 
             Dim link As New PrintableComponentLink(New PrintingSystem)
@@ -93,8 +99,8 @@ Partial Public Class FRM_Consulta_Pedido_Venda
             _dataVencimentoContratoComodato = dataVencimento
             gridItens.DataSource = _pedidoRelatorio.Itens
 
-            ' GerarRelatorio sets no column visibility, so this contract layout carries over to a
-            ' later sales document printed from the same form.
+            ' GerarRelatorio puts the columns back in their places, and hides the serial column
+            ' again, for a later sales document printed from the same form.
             clmValor.Visible = False
             clmDesconto.Visible = False
             clmTipoNota.Visible = False
@@ -255,7 +261,7 @@ Partial Public Class FRM_Consulta_Pedido_Venda
         Try
 
             ' DataRowCount counts data rows only, so a grid with no data rows never exports. Any
-            ' export error is caught and dropped without a message.
+            ' export error is caught and logged.
             If GridPedidos.DataRowCount > 0 Then
                 ' Excel exports the GridControl, while HTML and TXT export the GridView.
                 ExportaRelatoriosExcel(GridConsulta, "C:\Ms\DraveDex\Relatorios\", "RLTPedidos" & Me.expData & Me.expLoja & ".xls", "Arquivos Excel (*.xls)|*.xls")
@@ -265,7 +271,7 @@ Partial Public Class FRM_Consulta_Pedido_Venda
                 Exit Sub
             End If
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
         End Try
 
     End Sub
@@ -283,7 +289,7 @@ Partial Public Class FRM_Consulta_Pedido_Venda
                 Exit Sub
             End If
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
         End Try
 
     End Sub
@@ -301,7 +307,7 @@ Partial Public Class FRM_Consulta_Pedido_Venda
                 Exit Sub
             End If
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
         End Try
 
     End Sub
