@@ -397,7 +397,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
 
                 ' The file holds the INI header, then the body, then the footer, in that order.
                 If Not ComCLS.WriteFileIO(Arquivo, CabecalhoINI + Caixa40Col + Rodape40COL, True) Then
-                    MsgBox("Erro ao imprimir no computador (" + PontoIP + ")" + vbCr + MENSAGEM_ERRO, MsgBoxStyle.YesNoCancel, Config.paf_nome)
+                    MsgBox("Erro ao imprimir no computador (" + PontoIP + ")" + vbCr + MENSAGEM_ERRO, MsgBoxStyle.Critical, Config.paf_nome)
                     Exit Function
                 End If
 
@@ -519,6 +519,11 @@ Partial Public Class FRM_Conta_Corrente_Assinada
 
             Col_Saida.AppearanceCell.Font = New Font("Arial", 18, FontStyle.Bold)
             Col_Saida.AppearanceCell.ForeColor = Color.Navy
+
+            If prt IsNot Nothing Then
+                prt.PrintingSystem.Dispose()
+                prt.Dispose()
+            End If
 
             Me.Cursor = Cursors.Default
         End Try
