@@ -110,16 +110,14 @@ Partial Public Class FRM_Conta_Corrente_Assinada
 
             ElseIf CDbl2(CUPOM) > 0 Then
 
-                Dim BancoDadosLocal As SqlClient.SqlConnection = New SqlClient.SqlConnection(Config.ConexaoDados)
+                Using BancoDadosLocal As SqlClient.SqlConnection = New SqlClient.SqlConnection(Config.ConexaoDados)
 
                 Dim BancoDadosTemporario_COMANDOSQL As SqlClient.SqlCommand
                 BancoDadosTemporario_COMANDOSQL = New SqlClient.SqlCommand("SELECT * FROM [Caixas em Uso] ORDER BY [Nome Caixa]", BancoDadosLocal)
 
                 BancoDadosLocal.Open()
 
-                Dim BancoDadosTemporario_DADOSLEITOR As SqlClient.SqlDataReader
-
-                BancoDadosTemporario_DADOSLEITOR = BancoDadosTemporario_COMANDOSQL.ExecuteReader
+                Using BancoDadosTemporario_DADOSLEITOR As SqlClient.SqlDataReader = BancoDadosTemporario_COMANDOSQL.ExecuteReader
 
                 Dim InstanciaTeste As String
 
@@ -163,6 +161,9 @@ Partial Public Class FRM_Conta_Corrente_Assinada
                     End If
 
                 Loop
+
+                End Using
+                End Using
 
                 GoTo Fim
 
@@ -353,7 +354,7 @@ Fim:
                 numLoja = ConfigLoja
             End If
 
-            If BloqueiaContaAssinada_Dados(Config.ConexaoDados, Bloquear, chkBloqueado.Checked, txtCodigo.Text, numLoja) = False Then GoTo handler
+            If BloqueiaContaAssinada_Dados(Config.ConexaoDados, Bloquear, chkBloqueado.Checked, txtCodigo.Text, numLoja) = False Then Exit Function
 
             If SelectRegistro("Código", txtCodigo.Text, "", False) Then GoTo handler
 
