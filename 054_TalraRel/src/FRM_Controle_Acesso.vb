@@ -194,7 +194,7 @@ Public Class FRM_Controle_Acesso
 
     ''' <summary>
     ''' Returns the first row index of GridView2 whose displayed screen name matches. With no match
-    ''' the loop ends and the default 0, the first row, is returned.
+    ''' an invalid row handle is returned.
     ''' </summary>
     Private Function GetIdGridView(ByVal Tela As String) As Integer
         For i As Integer = 0 To Me.GridView2.RowCount - 1
@@ -202,6 +202,7 @@ Public Class FRM_Controle_Acesso
                 Return i
             End If
         Next
+        Return GridControl.InvalidRowHandle
     End Function
 
     '----------------------------------------------------------------------
@@ -565,6 +566,7 @@ proximo:
     ''' </summary>
     Private Function ValidaRepetido2() As Boolean
         Dim result As Boolean = False
+        Dim filtroGrid As Boolean = Me.GridView2.ActiveFilterEnabled
         Try
             If Not MsgBox("Adicionar todos os níveis ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, Config.paf_nome) = MsgBoxResult.Yes Then
                 result = False
@@ -581,6 +583,7 @@ proximo:
             Dim i As Integer
             Dim Consulta() As System.Data.DataRow
             Dim drow As DataRow
+            Me.GridView2.ActiveFilterEnabled = False
 
             For i = 0 To TabelaCons.Rows.Count - 1
 
@@ -594,7 +597,7 @@ proximo:
                         ' it.
                         If Not InserirRegistro(True, i, CStr(drow("Tela"))) Then
                             result = False
-                            Exit Function
+                            Exit Try
                         End If
 
                     End If
@@ -611,6 +614,7 @@ proximo:
         Catch ex As System.Exception
             MsgBox(ex.Message)
         End Try
+        Me.GridView2.ActiveFilterEnabled = filtroGrid
 
         Return result
     End Function
