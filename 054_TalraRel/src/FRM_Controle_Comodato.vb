@@ -325,24 +325,28 @@ Public Class FRM_Controle_Comodato
             Dim QtdMov As String = ""
             Dim COD_IDENT As Integer
             Dim COD_PROD As Double
+            Dim statusAnterior As Integer
+            Dim falhou As Boolean = False
             For i As Integer = 0 To grdIdentificadores.RowCount - 1
                 If arraySelectedRows.Item(i) = True Then
                     ' ID_IDENT is a hidden bound column, and it is the key passed to the update
                     ' procedure.
                     COD_IDENT = grdIdentificadores.GetRowCellDisplayText(i, "ID_IDENT")
+                    statusAnterior = grdIdentificadores.GetRowCellDisplayText(i, "COD_STATUS")
                     query = "EXEC [dbo].[PRODUTO_NUMIDENT_UPDATE] "
                     query &= crtNumero(COD_IDENT)
                     query &= "," & crtNumero(cbStatus.SelectedValue)
                     query &= "," & crtTexto(Config.ConfigUsuarioNome)
                     status = ClassesMisterChefNet.ClasseFuncoesGerais.InserirAtualizaRegistro(Config.ConexaoDados, query, Config.TemWEB)
-                    ' Stock moves only after that unit's status update reports success.
-                    If status Then
+                    If Not status Then falhou = True
+                    ' Stock moves only after that unit's status update reports success and its availability changes.
+                    If status AndAlso ((statusAnterior = 0) <> (CInt(cbStatus.SelectedValue) = 0)) Then
                         COD_PROD = grdIdentificadores.GetRowCellDisplayText(i, "Código Produto")
                         ' The quantity is read before the stock procedure runs, so the history
                         ' records the quantity from before the move.
                         QtdAtual = ComCLS.GetQuantidadeAtualEstoque(Config.ConexaoDados, COD_PROD.ToString, ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja)
                         ' A new status of 0 (Disponível) adds one unit to stock, and any other new
-                        ' status removes one. Each ticked row moves exactly one unit.
+                        ' status removes one. Each ticked row whose availability changes moves exactly one unit.
                         If cbStatus.SelectedValue = 0 Then
                             QueryEstoque = "EXEC [dbo].[Estoque_Aumenta_Estoque] "
                         Else
@@ -353,11 +357,19 @@ Public Class FRM_Controle_Comodato
                         QueryEstoque &= "," & Formata_Texto_Dados(ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja.ToString)
                         status = ClassesMisterChefNet.ClasseFuncoesGerais.InserirAtualizaRegistro(Config.ConexaoDados, QueryEstoque, Config.TemWEB)
                         ' Histórico da movimentação de estoque
-                        ComCLS.GravarHistoricoMovimentacaoEstoque(Config.ConexaoDados, COD_PROD.ToString, QtdAtual, "1", "ENTRADA/SAIDA", "COMODATO ATUALIZA STATUS IDENTIFICADOR", ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja, False)
+                        If status Then
+                            ComCLS.GravarHistoricoMovimentacaoEstoque(Config.ConexaoDados, COD_PROD.ToString, QtdAtual, "1", "ENTRADA/SAIDA", "COMODATO ATUALIZA STATUS IDENTIFICADOR", ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja, False)
+                        Else
+                            falhou = True
+                        End If
                     End If
                 End If
             Next
-            MsgBox("Atualização efetuada com sucesso!", MsgBoxStyle.Information, Configuracoes.Config.paf_nome)
+            If falhou Then
+                MsgBox("Um ou mais identificadores não foram atualizados!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
+            Else
+                MsgBox("Atualização efetuada com sucesso!", MsgBoxStyle.Information, Configuracoes.Config.paf_nome)
+            End If
             ' Reloading clears all ticks and rebuilds the flags for the refreshed rows.
             arraySelectedRows.Clear()
             Buscar()
