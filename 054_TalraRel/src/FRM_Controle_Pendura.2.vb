@@ -122,7 +122,7 @@ DAQUI:
             End If
 
             If Not BloqueiaContaAssinada_Dados(UsarCLS.ConexaoDados, Bloquear, chkBloqueado.Checked, txtCodigo.Text, UsarCLS.ConfigLoja) Then
-                BloqueiaContaAssinada = True
+                BloqueiaContaAssinada = False
                 Exit Function
             End If
 
