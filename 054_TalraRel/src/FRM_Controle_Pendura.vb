@@ -333,14 +333,6 @@ Partial Public Class FRM_Controle_Pendura
                 txtLimite.Text = FormatNumber(Convert.ToString(DsData.Tables(0).Rows(0).Item("Limite")), )
             End If
 
-            ' A limit of zero or less means no limit, so a text is shown instead of a remaining
-            ' amount.
-            If CDblMister(txtLimite.Text) > 0 Then
-                txtTotalPermitido.Text = FormatNumber(CDblMister(txtLimite.Text) - CDblMister(txtTotalPendurado.Text), )
-            Else
-                txtTotalPermitido.Text = "Sem Limite"
-            End If
-
             If Not IsDBNull(DsData.Tables(0).Rows(0).Item("Não aceitar Pendura")) Then
                 chkBloqueado.Checked = Convert.ToString(DsData.Tables(0).Rows(0).Item("Não aceitar Pendura"))
             End If
@@ -350,6 +342,14 @@ Partial Public Class FRM_Controle_Pendura
             If CarregaGradePenduras() = False Then
                 SelecionaRegistro = True
                 Exit Function
+            End If
+
+            ' A limit of zero or less means no limit, so a text is shown instead of a remaining
+            ' amount.
+            If CDblMister(txtLimite.Text) > 0 Then
+                txtTotalPermitido.Text = FormatNumber(CDblMister(txtLimite.Text) - CDblMister(txtTotalPendurado.Text), )
+            Else
+                txtTotalPermitido.Text = "Sem Limite"
             End If
 
 
