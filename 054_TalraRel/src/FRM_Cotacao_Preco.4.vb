@@ -91,18 +91,16 @@ Partial Public Class FRM_Cotacao_Preco
                 Dim strSelecao As String
                 If GBoxLojas.Visible = False Then
                     ' Sugestão is minimum minus (stock / divisor + Encomendado). Example: minimum
-                    ' 10, stock 24, divisor 6 and Encomendado 2 give 10 - (4 + 2) = 4. If
-                    ' Encomendado is NULL the whole expression is NULL and COALESCE turns it into
-                    ' 0.
+                    ' 10, stock 24, divisor 6 and Encomendado 2 give 10 - (4 + 2) = 4. A NULL
+                    ' Encomendado counts as 0.
                     SQl &= "SELECT [Código Produto], [Nome Produto], Grupo, Subgrupo, [Quantidade Estoque] / [Dividido por] AS Quantidade, COALESCE (Encomendado, 0) "
-                    SQl &= " AS Encomendado, COALESCE ([Quantidade Mínima] - (([Quantidade Estoque] / [Dividido por]) + Encomendado), 0) AS Sugestão, [Unidade Compra], "
+                    SQl &= " AS Encomendado, COALESCE ([Quantidade Mínima] - (([Quantidade Estoque] / [Dividido por]) + COALESCE (Encomendado, 0)), 0) AS Sugestão, [Unidade Compra], "
                     SQl &= " [Preço Compra], COALESCE ([Fornecedor 1],0) 'Fornecedor1', COALESCE ([Fornecedor 2],0) 'Fornecedor2', COALESCE ([Fornecedor 3],0) 'Fornecedor3', COALESCE ([Fornecedor 4],0) 'Fornecedor4', [Fornecedor 4] 'Fornecedor', COALESCE ([Valor Compra],0) 'Valor', [Prazo Entrega] 'Entrega', [Condição Pagamento] 'Pagamento'"
                     SQl &= " FROM Estoque"
                     If txtFornecedor.Text <> "" Then SQl &= " INNER JOIN [EstoqueFornecedores] ON [EstoqueFornecedores].[CodigoProduto_FK] = Estoque.[Código Produto] "
                     If cbTipoListagem.SelectedIndex = 0 Then
-                        ' A NULL Encomendado makes this comparison unknown, so such products are
-                        ' left out of the "below minimum" listing.
-                        SQl &= " WHERE ([Quantidade Mínima] - (([Quantidade Estoque] / [Dividido por]) + Encomendado) > 0)"
+                        ' A NULL Encomendado counts as 0 in the "below minimum" listing.
+                        SQl &= " WHERE ([Quantidade Mínima] - (([Quantidade Estoque] / [Dividido por]) + COALESCE (Encomendado, 0)) > 0)"
                     Else
                         SQl &= " WHERE ([Código Produto] IS NOT NULL)"
                     End If
@@ -190,7 +188,7 @@ Partial Public Class FRM_Cotacao_Preco
                 ' store's need. Example: Loja1 = 5 and Loja2 = -3 give a query Sugestão of 2;
                 ' after this loop Sugestão = 5 and Loja2 = 0.
                 For ll As Integer = 0 To GridView5.DataRowCount - 1 Step 1
-                    If GridView5.GetRowCellDisplayText(ll, "Marcar") = "Checked" Then
+                    If GBoxLojas.Visible = True AndAlso GridView5.GetRowCellDisplayText(ll, "Marcar") = "Checked" Then
                         For i As Integer = 0 To DataSet_Cotacao.Tables(0).Rows.Count - 1 Step 1
                             ' The Loja columns exist only in the multi-store result.
                             If DataSet_Cotacao.Tables(0).Rows(i)("Loja" & GridView5.GetRowCellDisplayText(ll, "Código Loja")) < 0 Then
@@ -233,7 +231,8 @@ Partial Public Class FRM_Cotacao_Preco
             GridView2.Columns("Fornecedor").FilterInfo = New DevExpress.XtraGrid.Columns.ColumnFilterInfo(DevExpress.XtraGrid.Columns.ColumnFilterType.Value, Nothing, String.Format("[Fornecedor]={0}", cbFornecedor1.SelectedValue), String.Format("[Fornecedor]='{0}'", cbFornecedor1.Text))
             MsgBox("Itens: " & GridView2.DataRowCount)
         Catch ex As Exception
-
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         End Try
     End Sub
 
@@ -271,7 +270,7 @@ Partial Public Class FRM_Cotacao_Preco
         Try
             Dim NLoja As String
             Dim SQL As String
-            Dim Sugestao As Integer
+            Dim Sugestao As Double
             ' The schema is built only for the first item. The per-store columns are fixed by the
             ' stores checked at that moment, and a later item for a store with no column fails
             ' when its value is written.
@@ -321,8 +320,7 @@ Partial Public Class FRM_Cotacao_Preco
             ItemDataRow("Nome Produto") = NomeProduto
             ItemDataRow("Unidade Compra") = UnidadeCompra
             ItemDataRow("Preço Compra") = PrecoCompra
-            ' Sugestao is an Integer, so each addition of a Double need is rounded to a whole
-            ' number with banker's rounding. Example: 2.5 becomes 2.
+            ' Sugestao is a Double, so fractional needs are summed without rounding.
             Sugestao = 0
             If GBoxLojas.Visible = True Then
                 For i As Integer = 0 To GridView5.DataRowCount - 1 Step 1
