@@ -410,14 +410,14 @@ Partial Public Class FRM_Cotacao_Preco
 
     Private Sub EscolheFornecedor1()
         Try
-            ' Each clash moves this combo to the next entry. Checks run against suppliers 2, 3 and
+            ' Each clash moves this combo to the next entry, wrapping to the first after the last. Checks run against suppliers 2, 3 and
             ' 4 in turn, and a move made for one clash is not checked again against earlier ones.
             If cbFornecedor1.SelectedValue = cbFornecedor2.SelectedValue Then
                 ' The required count grows with each slot compared: more than 1 entry for the
                 ' first check, more than 2 for the second, more than 3 for the third. Otherwise
                 ' the box is unchecked.
                 If cbFornecedor1.Items.Count > 1 Then
-                    cbFornecedor1.SelectedIndex = cbFornecedor1.SelectedIndex + 1
+                    cbFornecedor1.SelectedIndex = (cbFornecedor1.SelectedIndex + 1) Mod cbFornecedor1.Items.Count
                 Else
                     MontaMsgBox("O único fornecedor cadastrado ja está escolhido!", 2, Config.paf_nome)
                     ' Unchecking raises CheckedChanged, which clears this supplier's combo and
@@ -428,7 +428,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             If cbFornecedor1.SelectedValue = cbFornecedor3.SelectedValue Then
                 If cbFornecedor1.Items.Count > 2 Then
-                    cbFornecedor1.SelectedIndex = cbFornecedor1.SelectedIndex + 1
+                    cbFornecedor1.SelectedIndex = (cbFornecedor1.SelectedIndex + 1) Mod cbFornecedor1.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, Config.paf_nome)
                     chkFornecedor1.Checked = False
@@ -437,7 +437,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             If cbFornecedor1.SelectedValue = cbFornecedor4.SelectedValue Then
                 If cbFornecedor1.Items.Count > 3 Then
-                    cbFornecedor1.SelectedValue = cbFornecedor1.SelectedValue + 1
+                    cbFornecedor1.SelectedIndex = (cbFornecedor1.SelectedIndex + 1) Mod cbFornecedor1.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, Config.paf_nome)
                     chkFornecedor1.Checked = False
@@ -452,7 +452,7 @@ Partial Public Class FRM_Cotacao_Preco
         Try
             If cbFornecedor2.SelectedValue = cbFornecedor1.SelectedValue Then
                 If cbFornecedor2.Items.Count > 1 Then
-                    cbFornecedor2.SelectedIndex = cbFornecedor2.SelectedIndex + 1
+                    cbFornecedor2.SelectedIndex = (cbFornecedor2.SelectedIndex + 1) Mod cbFornecedor2.Items.Count
                 Else
                     MontaMsgBox("O único fornecedor cadastrado ja está escolhido!", 2, Config.paf_nome)
                     chkFornecedor2.Checked = False
@@ -461,7 +461,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             If cbFornecedor2.SelectedValue = cbFornecedor3.SelectedValue Then
                 If cbFornecedor2.Items.Count > 2 Then
-                    cbFornecedor2.SelectedValue = cbFornecedor2.SelectedValue + 1
+                    cbFornecedor2.SelectedIndex = (cbFornecedor2.SelectedIndex + 1) Mod cbFornecedor2.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, Config.paf_nome)
                     chkFornecedor2.Checked = False
@@ -470,7 +470,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             If cbFornecedor2.SelectedValue = cbFornecedor4.SelectedValue Then
                 If cbFornecedor2.Items.Count > 3 Then
-                    cbFornecedor2.SelectedValue = cbFornecedor2.SelectedValue + 1
+                    cbFornecedor2.SelectedIndex = (cbFornecedor2.SelectedIndex + 1) Mod cbFornecedor2.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, Config.paf_nome)
                     chkFornecedor2.Checked = False
@@ -485,7 +485,7 @@ Partial Public Class FRM_Cotacao_Preco
         Try
             If cbFornecedor3.SelectedValue = cbFornecedor1.SelectedValue Then
                 If cbFornecedor3.Items.Count > 1 Then
-                    cbFornecedor3.SelectedValue = cbFornecedor3.SelectedValue + 1
+                    cbFornecedor3.SelectedIndex = (cbFornecedor3.SelectedIndex + 1) Mod cbFornecedor3.Items.Count
                 Else
                     MontaMsgBox("O único fornecedor cadastrado ja está escolhido!", 2, Config.paf_nome)
                     chkFornecedor3.Checked = False
@@ -494,7 +494,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             If cbFornecedor3.SelectedValue = cbFornecedor2.SelectedValue Then
                 If cbFornecedor3.Items.Count > 2 Then
-                    cbFornecedor3.SelectedValue = cbFornecedor3.SelectedValue + 1
+                    cbFornecedor3.SelectedIndex = (cbFornecedor3.SelectedIndex + 1) Mod cbFornecedor3.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, Config.paf_nome)
                     chkFornecedor3.Checked = False
@@ -503,7 +503,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             If cbFornecedor3.SelectedValue = cbFornecedor4.SelectedValue Then
                 If cbFornecedor3.Items.Count > 3 Then
-                    cbFornecedor3.SelectedValue = cbFornecedor3.SelectedValue + 1
+                    cbFornecedor3.SelectedIndex = (cbFornecedor3.SelectedIndex + 1) Mod cbFornecedor3.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, Config.paf_nome)
                     chkFornecedor3.Checked = False
@@ -518,7 +518,7 @@ Partial Public Class FRM_Cotacao_Preco
         Try
             If cbFornecedor4.SelectedValue = cbFornecedor1.SelectedValue Then
                 If cbFornecedor4.Items.Count > 1 Then
-                    cbFornecedor4.SelectedValue = cbFornecedor4.SelectedValue + 1
+                    cbFornecedor4.SelectedIndex = (cbFornecedor4.SelectedIndex + 1) Mod cbFornecedor4.Items.Count
                 Else
                     MontaMsgBox("O único fornecedor cadastrado ja está escolhido!", 2, Config.paf_nome)
                     chkFornecedor4.Checked = False
@@ -527,7 +527,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             If cbFornecedor4.SelectedValue = cbFornecedor2.SelectedValue Then
                 If cbFornecedor4.Items.Count > 2 Then
-                    cbFornecedor4.SelectedValue = cbFornecedor4.SelectedValue + 1
+                    cbFornecedor4.SelectedIndex = (cbFornecedor4.SelectedIndex + 1) Mod cbFornecedor4.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, Config.paf_nome)
                     chkFornecedor4.Checked = False
@@ -536,7 +536,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             If cbFornecedor4.SelectedValue = cbFornecedor3.SelectedValue Then
                 If cbFornecedor4.Items.Count > 3 Then
-                    cbFornecedor4.SelectedValue = cbFornecedor4.SelectedValue + 1
+                    cbFornecedor4.SelectedIndex = (cbFornecedor4.SelectedIndex + 1) Mod cbFornecedor4.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, Config.paf_nome)
                     chkFornecedor4.Checked = False
