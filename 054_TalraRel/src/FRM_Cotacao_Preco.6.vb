@@ -15,6 +15,8 @@ Partial Public Class FRM_Cotacao_Preco
 
 #Region "Variaveis"
 
+    Private blnGravacaoFalhou As Boolean
+
 #End Region
 
 #Region "Funções"
@@ -232,6 +234,8 @@ Partial Public Class FRM_Cotacao_Preco
         Try
             Me.Cursor = Cursors.WaitCursor
 
+            blnGravacaoFalhou = False
+
             If txtCodigoCotacao.Text = "" Then
                 If GeraCodigoCotacao() = False Then Return False
 
@@ -244,9 +248,11 @@ Partial Public Class FRM_Cotacao_Preco
             Else
                 Update_Registro_Grade(Exibir)
             End If
+            If blnGravacaoFalhou Then Return False
             GravarCotacao = True
         Catch ex As Exception
-
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         Finally
             Me.Cursor = Cursors.Default
         End Try
@@ -329,7 +335,10 @@ Partial Public Class FRM_Cotacao_Preco
 
                 SqlInsert += ", NULL"
 
-                If InserirRegistro(SqlInsert) = False Then Exit Sub
+                If InserirRegistro(SqlInsert) = False Then
+                    blnGravacaoFalhou = True
+                    Exit Sub
+                End If
 
                 If Me.GBoxLojas.Visible Then
                     For LojaLoop = 0 To GridView5.DataRowCount - 1
@@ -341,7 +350,10 @@ Partial Public Class FRM_Cotacao_Preco
                             SqlInsert += "," & Formata_Numerico_Dados(GridView5.GetRowCellDisplayText(LojaLoop, "Código Loja"))
                             SqlInsert += "," & Formata_Numerico_Dados(GridView2.GetRowCellDisplayText(Loop1, ColunaLoja))
 
-                            If InserirRegistro(SqlInsert) = False Then Exit Sub
+                            If InserirRegistro(SqlInsert) = False Then
+                                blnGravacaoFalhou = True
+                                Exit Sub
+                            End If
                         End If
                     Next
                 End If
@@ -355,6 +367,7 @@ Partial Public Class FRM_Cotacao_Preco
             End If
 
         Catch ex As Exception
+            blnGravacaoFalhou = True
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
         End Try
