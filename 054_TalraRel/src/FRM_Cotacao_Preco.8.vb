@@ -340,7 +340,7 @@ Partial Public Class FRM_Cotacao_Preco
                         Assunto = "Pedido de compra Nº: " & NumeroPedido & "  Loja:" & NomeLoja
                     End If
 
-                    Dim msg1 As Object = Atualizacao.EnviarEmail(Config.Config_Compras_Email, FROMEMAIL, smtpServer, Assunto, EmailAnexo, EmailTexto, UsuarioSMTP, SenhaSMTP, SmtpPort, SSL, True, "", False)
+                    Dim msg1 As Object = Atualizacao.EnviarEmail(ComCLS.Retorno1, FROMEMAIL, smtpServer, Assunto, EmailAnexo, EmailTexto, UsuarioSMTP, SenhaSMTP, SmtpPort, SSL, True, "", False)
 
                     Atualizacao = Nothing
 
