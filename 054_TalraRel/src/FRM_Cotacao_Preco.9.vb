@@ -36,10 +36,15 @@ Partial Public Class FRM_Cotacao_Preco
 
                 NroPedido = GeraNumeroPedido()
 
-                ' The NomeLoja argument is replaced here by the first row of GridView5. That value
-                ' alone decides the print title and the e-mail subject, and an empty name drops
-                ' the "Loja:" part.
-                NomeLoja = GridView5.GetRowCellDisplayText(0, "Nome Loja")
+                ' The NomeLoja argument is replaced here by the GridView5 row whose store code is
+                ' CodLoja. That value alone decides the print title and the e-mail subject, and an
+                ' empty name drops the "Loja:" part.
+                For j = 0 To GridView5.DataRowCount - 1
+                    If GridView5.GetRowCellDisplayText(j, "Código Loja") = CStr(CodLoja) Then
+                        NomeLoja = GridView5.GetRowCellDisplayText(j, "Nome Loja")
+                        Exit For
+                    End If
+                Next
 
                 'Monta SQl de Insert
                 Dim Sql As String
@@ -585,6 +590,8 @@ Proximo:
                 AtualizaDatasetFornecedores()
 
                 LimpaCotacao()
+
+                MenuEncomendar = True
 
             End If
 
