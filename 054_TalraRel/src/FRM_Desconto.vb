@@ -207,8 +207,10 @@ Public Class FRM_Desconto
             Calculo = (FuncoesDados.C_decCampo(txtReais.Text) * 100) / FuncoesDados.C_decCampo(txtValorConta.Caption)
 
             ' Writing txtPorcentagem fires its TextChanged, which recomputes txtReais from the
-            ' rounded percentage, so the typed amount can shift by rounding.
+            ' rounded percentage, so the typed amount is put back afterwards.
+            Dim ValorDigitado As String = txtReais.Text
             txtPorcentagem.Text = ComCLS.FormataCasasDecimais(Calculo.ToString, 2)
+            txtReais.Text = ValorDigitado
 
         Catch ex As Exception
 
@@ -464,7 +466,7 @@ Public Class FRM_Desconto
     Private Sub txtPorcentagem_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPorcentagem.TextChanged
         Try
             ' Runs on every edit of the percentage, including the one made by PorcentoDesconto,
-            ' keeping the amount tied to it.
+            ' which then puts the typed amount back.
             RealDesconto()
         Catch ex As Exception
 
