@@ -46,17 +46,17 @@ Public Class FRM_Desconto_Seleciona_Tipo
             ' The two fixed entries X1 and X2 are loaded before the discount types read from the
             ' database.
             If Not TipoDescontoCarrega(lstDesconto, 0, "X1", "DESCONTO PADRAO", CStr(0), False) Then
-                FrmLoad = True
+                FrmLoad = False
                 Exit Function
             End If
 
             If Not TipoDescontoCarrega(lstDesconto, 0, "X2", "DESCONTO CLIENTE", CStr(0), False) Then
-                FrmLoad = True
+                FrmLoad = False
                 Exit Function
             End If
 
             If Not SelecionaTipoDesconto(Config.ConexaoDados, lstDesconto) Then
-                FrmLoad = True
+                FrmLoad = False
                 Exit Function
             End If
 
