@@ -39,7 +39,7 @@ Partial Public Class FRM_Divide_Assinada
 
 
     Private Sub txtValor1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtValor1.KeyDown
-        ' Any exception raised while finishing the split is swallowed here with no message or log.
+        ' Any exception raised while finishing the split is shown and logged here.
         Try
             If e.KeyCode = Keys.Enter Then
                 ' Enter on a share finishes the split only when the next row is hidden, meaning
@@ -53,6 +53,8 @@ Partial Public Class FRM_Divide_Assinada
                 End If
             End If
         Catch ex As Exception
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
@@ -419,8 +421,8 @@ Partial Public Class FRM_Divide_Assinada
                              chkBloqueado As CheckBox, ByVal txtLimite As TextBox, ByVal txtSaldo As TextBox, ByVal txtPermitido As TextBox, ByVal txtLoja As Label)
         Dim Codigo As String
         Dim CodigoBarras As String
-        ' Any exception here is swallowed with no message or log, unlike PesquisaCliente, which
-        ' shows and logs its errors.
+        ' Any exception here is shown and logged, as in PesquisaCliente, which also shows and
+        ' logs its errors.
         Try
             ' Empty search text is ignored without a message.
             If txtBusca.Text = "" Then Exit Sub
@@ -461,6 +463,8 @@ Partial Public Class FRM_Divide_Assinada
             End If
 
         Catch ex As Exception
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
@@ -486,6 +490,7 @@ Partial Public Class FRM_Divide_Assinada
             End If
 
             Pesquisa.ShowDialog()
+            Pesquisa.Dispose()
 
             ' The chosen customer comes back through the shared
             ' Configuracoes.Config.ClienteNumeroCFG, not through the dialog's result. An empty
