@@ -73,7 +73,7 @@ Public Class FRM_Edita_Compra
             Dim RetornoSqlDataReader As SqlDataReader
             PreencheCbFrete = False
 
-            Dim SqlConnection1 As New SqlClient.SqlConnection(Config.ConexaoDados)
+            Using SqlConnection1 As New SqlClient.SqlConnection(Config.ConexaoDados)
             ' The inner query picks the newest Vigencia on or before the given date for this
             ' Registro and Campo. The outer query then returns every row whose Vigencia equals
             ' that one.
@@ -97,6 +97,7 @@ Public Class FRM_Edita_Compra
             End If
 
             PreencheCbFrete = True
+            End Using
         Catch ex As Exception
 
         End Try
@@ -107,7 +108,7 @@ Public Class FRM_Edita_Compra
             Dim RetornoSqlDataReader As SqlDataReader
             SelecionaCbFrete = ""
 
-            Dim SqlConnection1 As New SqlClient.SqlConnection(Config.ConexaoDados)
+            Using SqlConnection1 As New SqlClient.SqlConnection(Config.ConexaoDados)
             ' Same vigência lookup as PreencheCbFrete, narrowed to rows whose VALOR equals indice.
             ' If several rows match, the last one read wins. The result is "" when nothing matches
             ' or on any error.
@@ -123,6 +124,7 @@ Public Class FRM_Edita_Compra
 
                 End If
             End While
+            End Using
         Catch ex As Exception
 
         End Try
@@ -278,9 +280,9 @@ Public Class FRM_Edita_Compra
                 Exit Function
             End If
 
-            ' Freight is sent as cbFreteporConta.SelectedIndex, the position in the bound list (-1
-            ' when nothing is selected), not the Valor held in getId.
-            If ComCLS.CompraEditaPedido(Config.ConexaoDados, Config.TemWEB, Me.arzPedido, ConfigLoja, txtDataEntrada.Text, txtFornecedor.Text, txtNumeroNotaFiscal.Text, txtDataEmissao.Text, txtCodigoFornecedor.Text, txtCNPJFornecedor.Text, txtIEFornecedor.Text, txtUFFornecedor.Text, txtModeloNota.Text, txtSerieNota.Text, cbFreteporConta.SelectedIndex, txtTransportadora.Text, txtCNPJTransportadora.Text, txtUFTransportadora.Text, txtPlacaVeiculo.Text) = False Then
+            ' Freight is sent as cbFreteporConta.SelectedValue, the Valor held in getId of the
+            ' selected item.
+            If ComCLS.CompraEditaPedido(Config.ConexaoDados, Config.TemWEB, Me.arzPedido, ConfigLoja, txtDataEntrada.Text, txtFornecedor.Text, txtNumeroNotaFiscal.Text, txtDataEmissao.Text, txtCodigoFornecedor.Text, txtCNPJFornecedor.Text, txtIEFornecedor.Text, txtUFFornecedor.Text, txtModeloNota.Text, txtSerieNota.Text, cbFreteporConta.SelectedValue, txtTransportadora.Text, txtCNPJTransportadora.Text, txtUFTransportadora.Text, txtPlacaVeiculo.Text) = False Then
                 CompraEdita = False
                 Exit Function
             End If
@@ -388,7 +390,7 @@ Public Class FRM_Edita_Compra
             If Config.LeDadoArquivoIni("Sintegra", "FornecedorInscricao", "0", "C:\Ms\Dravedex\Dravedex.ini") = "1" Then
                 If Trim(txtIEFornecedor.Text) = "" Then
                     MsgBox("Inscrição estadual do fornecedor em branco !", MsgBoxStyle.Exclamation, Config.paf_nome)
-                    FuncoesDados.LimpaeFoco(txtCNPJFornecedor, False)
+                    FuncoesDados.LimpaeFoco(txtIEFornecedor, False)
                     Exit Function
                 End If
             End If
