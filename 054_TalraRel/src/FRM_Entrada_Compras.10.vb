@@ -290,6 +290,12 @@ Partial Public Class FRM_Entrada_Compras
       MsgBox(ex.Message)
     Finally
       ConfiguraColunas(False)
+      If Link IsNot Nothing Then
+        RemoveHandler Link.CreateReportHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
+        Dim ps As PrintingSystem = Link.PrintingSystem
+        Link.Dispose()
+        If ps IsNot Nothing Then ps.Dispose()
+      End If
     End Try
     Exit Function
   End Function
