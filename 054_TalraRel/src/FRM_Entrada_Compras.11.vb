@@ -141,13 +141,16 @@ Partial Public Class FRM_Entrada_Compras
                 pasta = doca_recebimento & "\" & Strings.Left(ComCLS.ReplaceCaracteresInvalidos(txtFornecedor.Text), 30) & " - NF" & txtNumeroNotaFiscal.Text & ".xml"
                 ' A second import of the same supplier and invoice number replaces the earlier
                 ' filed copy.
-                If System.IO.File.Exists(pasta) Then System.IO.File.Delete(pasta)
-                FileCopy(myFile, pasta)
+                If Not String.Equals(System.IO.Path.GetFullPath(myFile), System.IO.Path.GetFullPath(pasta), StringComparison.OrdinalIgnoreCase) Then
+                    If System.IO.File.Exists(pasta) Then System.IO.File.Delete(pasta)
+                    FileCopy(myFile, pasta)
+                End If
             Else
                 ' A failed import resets the screen so no partial order stays loaded.
                 FrmClear()
                 LimpaGrade()
                 FrmBloqueia()
+                Return False
             End If
 
             lblAguarde.Visible = False
