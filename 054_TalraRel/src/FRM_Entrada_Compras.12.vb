@@ -162,7 +162,7 @@ Partial Public Class FRM_Entrada_Compras
             End If
 
             'CHAVE NFE
-            Dim conteudoArquivo = New StreamReader(arqXML, Encoding.UTF8).ReadToEnd()
+            Dim conteudoArquivo = File.ReadAllText(arqXML, Encoding.UTF8)
 
             ' The key is found in the raw text: Id="NFe is 7 characters, so +7 lands on the first
             ' digit and 44 characters are taken. If the marker is absent, InStr returns 0 and Mid
@@ -209,7 +209,7 @@ Partial Public Class FRM_Entrada_Compras
             Me.cbFreteporConta.SelectedValue = ComCLS.ArqXmlLeNode(0, "", 0, "transp", "modFrete", "", arqXML)
 
             'TRANSPORTADORA
-            Dim xMod As String = ComCLS.ArqXmlLeNode(0, "", 0, "transp", "Nome", "", arqXML)
+            Dim xMod As String = ComCLS.ArqXmlLeNode(0, "", 0, "transporta", "xNome", "", arqXML)
             ' "O PROPRIO" means the supplier carries the goods, so the carrier fields copy the
             ' supplier's name, CNPJ and state.
             If xMod = "O PROPRIO" Then
@@ -319,7 +319,7 @@ RecarregaItem:
                         If (Me.AbreCardapio(CodigoProduto, crtNumero(Me.txtCodigoFornecedor.Text))) Then
                             ' A product picked or registered in the menu screen is read straight
                             ' from Estoque by its code, skipping the supplier-reference join.
-                            If (ComCLS.CampoOptional(Config.ConexaoDados, "SELECT * FROM [Estoque] (nolock) WHERE [Código Produto] = " & crtNumero(ArmazenaCodigoCardapio) & " AND [Loja] = " & crtNumero(ConfigLoja), Config.TemWEB, True, "Código Produto", "Código Referência", "Nome Produto", "Grupo", "SubGrupo", "Unidade", "Dividido por", "Unidade Compra", "Plano de Contas", "Plano de Contas2", "CFOP", "CST")) Then
+                            If (ComCLS.CampoOptional(Config.ConexaoDados, "SELECT * FROM [Estoque] (nolock) WHERE [Código Produto] = " & crtNumero(ArmazenaCodigoCardapio) & " AND [Loja] = " & crtNumero(ConfigLoja), Config.TemWEB, True, "Código Produto", "Código Referência", "Nome Produto", "Grupo", "SubGrupo", "Unidade", "Dividido por", "Unidade Compra", "Plano de Contas", "Plano de Contas2", "CFOP", "CST", "CSOSN_Entrada", "Produto Composto")) Then
                                 GoTo ProdutosItens
                             Else
                                 Return False
