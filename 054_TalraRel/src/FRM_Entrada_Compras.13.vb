@@ -190,6 +190,7 @@ Partial Public Class FRM_Entrada_Compras
             frm.ShowDialog()
 
             frm.arzEdicaoProduto = False
+            frm.Dispose()
 
             ' Posts pending edits to the data source before CalculaLinha reads the row. Reversing
             ' these two would calculate on stale values.
@@ -421,6 +422,7 @@ Partial Public Class FRM_Entrada_Compras
 
             Me.chkImpostoPorItem.Checked = True
             Me.chkAcrescimoDescontoPorItem.Checked = True
+            mOK = True
 
         Catch ex As Exception
 
