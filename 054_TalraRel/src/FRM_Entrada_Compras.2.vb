@@ -130,6 +130,9 @@ Partial Public Class FRM_Entrada_Compras
 
             PreencheCbFrete = True
         Catch ex As Exception
+        Finally
+            If Reader IsNot Nothing Then Reader.Close()
+            If Connection0 IsNot Nothing Then Connection0.Dispose()
         End Try
     End Function
 
