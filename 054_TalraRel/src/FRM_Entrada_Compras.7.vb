@@ -33,7 +33,7 @@ Partial Public Class FRM_Entrada_Compras
             Else
 
                 If ExisteTributoF = True Then
-                    If GridView2.GetRowCellValue(x, "Tributo Compra") = "F" Then
+                    If IsDBNull(GridView2.GetRowCellValue(x, "Tributo Compra")) = False AndAlso GridView2.GetRowCellValue(x, "Tributo Compra") = "F" Then
 
                         ValorSTF = CustoRateiaProduto(Total_Produtos_ICMS_ST, ValorF, GridView2.GetRowCellValue(x, "Valor"))
 
