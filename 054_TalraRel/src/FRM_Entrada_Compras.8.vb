@@ -189,7 +189,7 @@ Partial Public Class FRM_Entrada_Compras
                 Exit Function
             End If
 
-            If txtDesconto.Text = "" Then
+            If Trim(txtDesconto.Text) = "" Then
                 MsgBox("Valor de desconto em branco !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtDesconto, False)
                 Exit Function
