@@ -477,7 +477,7 @@ Partial Public Class FRM_Entrada_Compras
 
             For N_registro = 0 To GridView2.DataRowCount - 1
 
-                If UCase(GridView2.GetRowCellValue(N_registro, "Tributo Compra")) = "T" Then
+                If IsDBNull(GridView2.GetRowCellValue(N_registro, "Tributo Compra")) = False AndAlso UCase(GridView2.GetRowCellValue(N_registro, "Tributo Compra")) = "T" Then
                     existeG = FormataPreco(C_dblCampo(existeG) + C_dblCampo(GridView2.GetRowCellValue(N_registro, "Valor")))
                 End If
 
@@ -514,7 +514,7 @@ Partial Public Class FRM_Entrada_Compras
 
             For N_registro = 0 To GridView2.DataRowCount - 1
 
-                If UCase(GridView2.GetRowCellValue(N_registro, "Tributo Compra")) = "F" Then
+                If IsDBNull(GridView2.GetRowCellValue(N_registro, "Tributo Compra")) = False AndAlso UCase(GridView2.GetRowCellValue(N_registro, "Tributo Compra")) = "F" Then
                     existeG = FormataPreco(C_dblCampo(existeG) + C_dblCampo(GridView2.GetRowCellValue(N_registro, "Valor")))
                 End If
 
