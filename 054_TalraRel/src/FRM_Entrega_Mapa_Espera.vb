@@ -12,7 +12,7 @@ Public Class FRM_Entrega_Mapa_Espera
 
             ' If the orders cannot be loaded, the form closes before it is ever shown.
             If PageLoadFRM() = False Then
-                Me.Close()
+                CloseFRM()
                 Exit Sub
             End If
 
