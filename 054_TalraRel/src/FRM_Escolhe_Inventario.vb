@@ -109,9 +109,9 @@ Public Class FRM_Escolhe_Inventario
             ' A row with an empty name deletes nothing and returns False.
             If SeVazio(GridView5.GetRowCellDisplayText(GridView5.FocusedRowHandle, "Nome Inventario")) Then Rslt = False : Exit Function
             If MsgBox("Excluir o inventario (" & GridView5.GetRowCellDisplayText(GridView5.FocusedRowHandle, "Nome Inventario") & ") ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Config.paf_nome) = MsgBoxResult.No Then Rslt = False : Exit Function
-            ' Matches on name and the grid's displayed date text, so every row of that count on
-            ' that date is removed.
-            If ClassesMisterChefNet.BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, "DELETE [Inventario Pendente] WHERE [Nome Inventario] = " & crtTexto(GridView5.GetRowCellDisplayText(GridView5.FocusedRowHandle, "Nome Inventario")) & " AND [Data] = " & crtData(GridView5.GetRowCellDisplayText(GridView5.FocusedRowHandle, "Data")), Config.TemWEB, True, False) = False Then Rslt = False : Exit Function
+            ' Matches on store, name and the grid's displayed date text, so every row of that count on
+            ' that date in the current store is removed.
+            If ClassesMisterChefNet.BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, "DELETE [Inventario Pendente] WHERE [Loja] = " & crtNumero(ClasseFuncoesGerais.ConfigLoja) & " AND [Nome Inventario] = " & crtTexto(GridView5.GetRowCellDisplayText(GridView5.FocusedRowHandle, "Nome Inventario")) & " AND [Data] = " & crtData(GridView5.GetRowCellDisplayText(GridView5.FocusedRowHandle, "Data")), Config.TemWEB, True, False) = False Then Rslt = False : Exit Function
 
             ' Reloads the list after the delete. If the reload fails, the form closes with no
             ' selection.
