@@ -206,6 +206,8 @@ Partial Public Class FRM_Etiqueta_Codigo_Barras
             Me.txtQtdeLinhas.Focus()
             retorno = True
         Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         End Try
         Return retorno
     End Function
@@ -228,7 +230,7 @@ Partial Public Class FRM_Etiqueta_Codigo_Barras
         Dim retorno As Boolean = False
         Try
             If Me.txtNomeProduto.Text = "" Then
-                MsgBox("Escolha um produto!", MsgBoxStyle.AbortRetryIgnore, paf_nome)
+                MontaMsgBox("Escolha um produto!", 2, paf_nome)
                 Exit Function
             End If
             If CDblMister(Me.txtQtdeLinhas.Text) = 0 Then
