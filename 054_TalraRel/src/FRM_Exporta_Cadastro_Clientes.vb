@@ -355,6 +355,8 @@ Public Class FRM_Exporta_Cadastro_Clientes
             End If
                 ExportarCliente = True
         Catch ex As Exception
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         Finally
             ' The Finally also resets the screen when the loop leaves early through Exit Function.
             lblAguarde.Visible = False
@@ -398,6 +400,8 @@ Public Class FRM_Exporta_Cadastro_Clientes
 
         Dim CmdSql As String = String.Empty
         Dim DTT As DateTime
+        Dim ConexaoSQL As SqlClient.SqlConnection = Nothing
+        Dim ConexaoAccess As System.Data.OleDb.OleDbConnection = Nothing
 
         Try
             pBar.Value = 0
@@ -414,7 +418,7 @@ Public Class FRM_Exporta_Cadastro_Clientes
             ' order. The SQL table must have every column the Access table has.
             CamposSql = ComCLS.PreparaCamposInsert(Config.ConexaoMDB, "Clientes", False, False)
 
-            Dim ConexaoSQL = New SqlClient.SqlConnection(Config.ConexaoDados)
+            ConexaoSQL = New SqlClient.SqlConnection(Config.ConexaoDados)
             ConexaoSQL.Open()
 
             Dim CmdSql_2 As String
@@ -429,7 +433,9 @@ Public Class FRM_Exporta_Cadastro_Clientes
             readerSql = CmdConSql.ExecuteReader
 
             '--------------------------------------------------------
-            Dim ConexaoAccess As New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\ms\misterchefnet\Retaguarda\Dados\Cadastros\" & Arquivo & ";Persist Security Info=False")
+            Dim Caminho As String = Config.PathMisterChefCadastrosCompartilhados
+            UsarFuncoesInternet.VerificaCaminho(Caminho)
+            ConexaoAccess = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Caminho & Arquivo & ";Persist Security Info=False")
 
             ' This total is used only for the progress bar, not to limit the rows read.
             Dim TotalRegistro As Integer = TotalRegistros(Loja)
@@ -543,6 +549,8 @@ Public Class FRM_Exporta_Cadastro_Clientes
             ComCLS.cErro.GravaLogErro(em, Me, "Comando:" & CmdSql, True)
             Return False
         Finally
+            If ConexaoSQL IsNot Nothing Then ConexaoSQL.Close()
+            If ConexaoAccess IsNot Nothing Then ConexaoAccess.Close()
             pBar.Value = 0
             Application.DoEvents()
         End Try
@@ -551,6 +559,8 @@ Public Class FRM_Exporta_Cadastro_Clientes
 
         Dim CmdSql As String = String.Empty
         Dim DTT As DateTime
+        Dim ConexaoSQL As SqlClient.SqlConnection = Nothing
+        Dim ConexaoAccess As System.Data.OleDb.OleDbConnection = Nothing
 
         Try
             Dim CamposSql As String
@@ -562,7 +572,7 @@ Public Class FRM_Exporta_Cadastro_Clientes
             CamposSql = ComCLS.PreparaCamposInsert(Config.ConexaoMDB, "TimesFutebol", False, False)
 
 
-            Dim ConexaoSQL = New SqlClient.SqlConnection(Config.ConexaoDados)
+            ConexaoSQL = New SqlClient.SqlConnection(Config.ConexaoDados)
             ConexaoSQL.Open()
 
             Dim CmdSql_2 As String
@@ -574,7 +584,9 @@ Public Class FRM_Exporta_Cadastro_Clientes
             readerSql = CmdConSql.ExecuteReader
 
             '--------------------------------------------------------
-            Dim ConexaoAccess As New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\ms\misterchefnet\Retaguarda\Dados\Cadastros\" & Arquivo & ";Persist Security Info=False")
+            Dim Caminho As String = Config.PathMisterChefCadastrosCompartilhados
+            UsarFuncoesInternet.VerificaCaminho(Caminho)
+            ConexaoAccess = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Caminho & Arquivo & ";Persist Security Info=False")
 
             ' This total is used only for the progress bar.
             Dim TotalRegistro As Integer = TotalRegistrosTimesFutebol(Loja)
@@ -649,6 +661,8 @@ Public Class FRM_Exporta_Cadastro_Clientes
             ComCLS.cErro.GravaLogErro(em, Me, "Comando:" & CmdSql, True)
             Return False
         Finally
+            If ConexaoSQL IsNot Nothing Then ConexaoSQL.Close()
+            If ConexaoAccess IsNot Nothing Then ConexaoAccess.Close()
             pBar.Value = 0
             Application.DoEvents()
         End Try
