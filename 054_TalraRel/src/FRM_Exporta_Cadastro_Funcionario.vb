@@ -259,7 +259,9 @@ Public Class FRM_Exporta_Cadastro_Funcionario
                     'CONFIGSERVER
                     If Config.TemWEB Then
                         'COPIA OS DADOS DO TERMINAL LOCAL PARA O WEBSERVICE
-                        CopiaWS(Util.Conversoes.Converters.crtNumero(GridView5.GetRowCellDisplayText(i, "Código Loja")))
+                        If Not CopiaWS(Util.Conversoes.Converters.crtNumero(GridView5.GetRowCellDisplayText(i, "Código Loja"))) Then
+                            Exit Function
+                        End If
                     End If
 
                     '--------------------------------------------------------------------------------
@@ -421,6 +423,9 @@ Public Class FRM_Exporta_Cadastro_Funcionario
     Private Function CopiaFuncionarioMDB(ByVal Arquivo As String, ByVal Loja As String) As Boolean
 
         CopiaFuncionarioMDB = False
+        Dim ConexaoDD As SqlClient.SqlConnection = Nothing
+        Dim LeSqlSRV As SqlClient.SqlDataReader = Nothing
+        Dim OleConnection As OleDbConnection = Nothing
         Try
             '------------------ 
             'INDICADOR DE PROGRESSO 
@@ -439,7 +444,7 @@ Public Class FRM_Exporta_Cadastro_Funcionario
             'CONFIGSERVER
             Dim StrCampos As String = ComCLS.PreparaCamposInsert(ClassesMisterChefNet.Configuracoes.Config.ConexaoMDB, "Funcionários", False, False)
             'CONFIGSERVER
-            Dim ConexaoDD As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
+            ConexaoDD = New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
 
             'CONFIGSERVER
             ConexaoDD.Open()
@@ -449,10 +454,8 @@ Public Class FRM_Exporta_Cadastro_Funcionario
             '----------------------------
             '--- MONTA O COMANDO PARA LER O SERVIDOR ---
             Dim CmdSqlSRV As New SqlClient.SqlCommand("SELECT " & StrCampos & " FROM [Funcionários] WHERE Loja = " & Loja & " ORDER BY [Código Funcionário]", ConexaoDD)
-            Dim LeSqlSRV As SqlClient.SqlDataReader
             LeSqlSRV = CmdSqlSRV.ExecuteReader()
 
-            Dim OleConnection As OleDbConnection
             Dim OleCommand As OleDbCommand
             Dim sqlInsert As String
             OleConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ClassesMisterChefNet.Configuracoes.Config.PathMisterChefCadastrosCompartilhados & Arquivo & ";Persist Security Info=False")
@@ -557,6 +560,12 @@ Public Class FRM_Exporta_Cadastro_Funcionario
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         Finally
+            Try
+                If LeSqlSRV IsNot Nothing Then LeSqlSRV.Close()
+                If OleConnection IsNot Nothing Then OleConnection.Close()
+                If ConexaoDD IsNot Nothing Then ConexaoDD.Close()
+            Catch exFecha As Exception
+            End Try
             PbControl3.Position = 0
             System.Windows.Forms.Application.DoEvents()
 
@@ -831,23 +840,26 @@ Public Class FRM_Exporta_Cadastro_Funcionario
     End Function
 
     ''' <summary>
-    ''' Runs the employee sync and then the access sync for one store. Its return value is never
-    ''' set, and the caller ignores it.
+    ''' Runs the employee sync and then the access sync for one store. Returns False when the
+    ''' employee sync fails, and the caller then stops the export.
     ''' </summary>
     Private Function CopiaWS(ByVal Loja As String) As Boolean
         Try
             lblAguarde.Text = "Aguarde, Copiando Funcionários Loja (" & Loja & ") - WS..."
             FuncoesDados.FrmEvento()
-            CopiaFuncionariosWS(Loja)
+            If Not CopiaFuncionariosWS(Loja) Then
+                Exit Function
+            End If
 
             lblAguarde.Text = "Aguarde, Copiando Acessos Loja (" & Loja & ") - WS..."
             FuncoesDados.FrmEvento()
             CopiaFuncionariosAcessosWS(Loja)
 
+            CopiaWS = True
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
-            lblAguarde.Visible = False
+            lblAguarde.Visible = True
         End Try
     End Function
 
@@ -890,27 +902,39 @@ Public Class FRM_Exporta_Cadastro_Funcionario
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Data Nascimento", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Data Admissão", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Data Demissão", False, ""), _
-                                         CBool(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Habilitado", False, "")), _
+                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Habilitado", False, "")), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Observação", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Senha", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Comissão", False, ""), _
-                                         CBool(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Tablita", False, "")), _
+                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Tablita", False, "")), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Mão Touch Screen", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "DDD", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Loja", False, ""), _
-                                         CBool(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Perfil", False, "")), _
+                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Perfil", False, "")), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Membro de Perfil", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Repique", False, ""), _
-                                         CInt(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "IBGE Cidade", False, "")), _
-                                         CInt(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "IBGE Estado", False, "")), _
+                                         TextoParaInteiro(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "IBGE Cidade", False, "")), _
+                                         TextoParaInteiro(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "IBGE Estado", False, "")), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Numero", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Complemento", False, ""), _
-                                         CBool(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Agente", False, "")))
+                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Agente", False, "")))
             Next
             CopiaFuncionariosWS = True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
+    End Function
+
+    Private Function TextoParaBooleano(ByVal Valor As Object) As Boolean
+        Dim Texto As String = CStr(Valor)
+        If String.IsNullOrEmpty(Texto) Then Return False
+        Return CBool(Texto)
+    End Function
+
+    Private Function TextoParaInteiro(ByVal Valor As Object) As Integer
+        Dim Texto As String = CStr(Valor)
+        If String.IsNullOrEmpty(Texto) Then Return 0
+        Return CInt(Texto)
     End Function
 
     Private Function CopiaFuncionariosAcessosWS(ByVal Loja As String) As Boolean
