@@ -64,12 +64,10 @@ Partial Public Class FRM_Busca_Ruas
             ' txtBuscaRapida, so the initial street must be assigned after this line or it is
             ' wiped out.
             cBoxPesquisa.SelectedIndex = 1
-            ' Assigning Text raises TextChanged, so FiltraOnLine runs here and the grid opens
-            ' already filtered by the initial street.
-            txtBuscaRapida.Text = Rua_Inicial
-            ' The city is set after the first query and txtCidade_TextChanged does nothing, so
-            ' Cidade_Inicial only narrows results from the next change to the search text.
+            ' txtCidade_TextChanged does nothing, so the city is set before the street, whose
+            ' TextChanged runs FiltraOnLine: the grid opens filtered by both.
             txtCidade.Text = Cidade_Inicial
+            txtBuscaRapida.Text = Rua_Inicial
 
             PageLoad = True
         Catch ex As Exception
