@@ -574,7 +574,8 @@ Public Class FRM_Cadastro_Bairros
             Dim Codigo As String = GridView2.GetRowCellDisplayText(Row + 1, "Código Bairro")
             If Codigo = "" Then Exit Sub
             SelecionaRegistro(Codigo, False)
-            GridView2.FocusedRowHandle = Row + 1
+            Row = Row + 1
+            GridView2.FocusedRowHandle = Row
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
