@@ -837,7 +837,7 @@ Partial Class FRM_Cadastro_Cartoes_Credito
         Me.ColunaDesconto.DisplayFormat.FormatString = "###,##0.00"
         Me.ColunaDesconto.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ColunaDesconto.FieldName = "Desconto"
-        Me.ColunaDesconto.GroupFormat.FormatString = "###.###,0.00"
+        Me.ColunaDesconto.GroupFormat.FormatString = "###,##0.00"
         Me.ColunaDesconto.GroupFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ColunaDesconto.Name = "ColunaDesconto"
         Me.ColunaDesconto.OptionsColumn.AllowEdit = False
