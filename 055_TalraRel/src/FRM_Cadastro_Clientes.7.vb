@@ -365,7 +365,7 @@ Partial Public Class FRM_Cadastro_Clientes
 
             ExibeColunaLoja()
 
-            GridControl1.Focus()
+            GridControl2.Focus()
 
         Catch ex As Exception
 
