@@ -80,7 +80,7 @@ Partial Public Class FRM_Cadastro_Clientes : Inherits DevExpress.XtraEditors.Xtr
 
             If Not pboxFoto.Image Is Nothing Then
                 If Not UsarCLS.SalvaImagem("C:\Ms\Misterchefnet\Foto.jpg", txtCodigoCliente.Text, txtLoja.Text) Then
-                    Exit Function
+                    Return False
                 End If
             End If
 
