@@ -260,14 +260,15 @@ Partial Public Class FRM_Cadastro_Clientes
         If arqImagem = "" Then Exit Sub
 
         'Se existir substitui
-        If System.IO.File.Exists("c:\ms\sellerionet\foto.jpg") = True Then
+        Dim MesmoArquivo As Boolean = String.Equals(System.IO.Path.GetFullPath(arqImagem), System.IO.Path.GetFullPath("c:\ms\sellerionet\foto.jpg"), StringComparison.OrdinalIgnoreCase)
+        If System.IO.File.Exists("c:\ms\sellerionet\foto.jpg") = True And Not MesmoArquivo Then
             Kill("c:\ms\sellerionet\foto.jpg")
         End If
 
         Try
 
             Try
-                System.IO.File.Copy(arqImagem, "c:\ms\sellerionet\foto.jpg")
+                If Not MesmoArquivo Then System.IO.File.Copy(arqImagem, "c:\ms\sellerionet\foto.jpg")
             Catch ex As Exception
                 MsgBox("Não foi possivel copiar o arquivo!", 16, UsarCLS.paf_nome)
                 Exit Sub
