@@ -79,6 +79,24 @@ Public Class Cadastros2Tests
         Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [Area_Loja] WHERE [NOME_AREA] = 'TESTE I27 AREA'").Rows.Count)
     End Sub
 
+    ' Cadastros ▸ Lojas ▸ Áreas: an area renamed to the name of another one is refused with the
+    ' screen's message
+    <Fact>
+    Public Sub AreaRenomeadaComNomeDeOutraRecusada()
+        Ambiente.Consulta("Execute Area_Loja_Inserir 'TESTE I27 AREA', 'SHOPPING', 'ADMINISTRADOR'")
+        Ambiente.Consulta("Execute Area_Loja_Inserir 'TESTE I27 RUA', 'CENTRO', 'ADMINISTRADOR'")
+        Dim codigo = CStr(Ambiente.Consulta("SELECT [Codigo_Area] FROM [Area_Loja] WHERE [NOME_AREA] = 'TESTE I27 RUA'").Rows(0)(0))
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Area_Loja)(
+            Sub() FuncoesDados.TelaCadastroAreaLoja(False, False),
+            Sub(t)
+                GetType(FRM_Cadastro_Area_Loja).GetMethod("SelecionaRegistro", Tela.Flags).Invoke(t, {codigo, False})
+                CType(Tela.Membro(t, "txtNome"), Control).Text = "TESTE I27 AREA"
+                Tela.Clica(t, "btnMenuGravar")
+            End Sub)
+        Assert.Contains("Já existe uma área cadastrada com esse nome!", mensagens)
+        Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [Area_Loja] WHERE [NOME_AREA] = 'TESTE I27 AREA'").Rows.Count)
+    End Sub
+
     ' Cadastros ▸ Lojas ▸ Modelos: a new store model is saved and shows in the list
     <Fact>
     Public Sub ModeloLojaNovoGravado()
