@@ -223,6 +223,22 @@ Public Class CadastrosTests
         Assert.Equal(1, Ambiente.Consulta("SELECT [Conta Corrente] FROM [Contas Financeiras] WHERE [Nome Conta] = 'TESTE I27 SANTANDER'").Rows.Count)
     End Sub
 
+    ' Cadastros ▸ Contas Financeiras: a stray letter typed among the holder's CPF/CNPJ digits is
+    ' left as typed, the screen going on
+    <Fact>
+    Public Sub ContaFinanceiraCpfCnpjComLetraMantido()
+        Dim texto As String = ""
+        Tela.Abre(Of FRM_Cadastro_Contas_Financeiras)(
+            Sub() FuncoesDados.TelaCadastroContasFinanceiras(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                Dim campo = CType(Tela.Membro(t, "txtCpfCnpj"), Control)
+                campo.Text = "1122233300018A"
+                texto = campo.Text
+            End Sub)
+        Assert.Equal("1122233300018A", texto)
+    End Sub
+
     ' Cadastros ▸ Lojas ▸ Pontos Franquia: a new points reason is saved with its points
     <Fact>
     Public Sub MotivoPontosNovoGravado()
