@@ -294,6 +294,22 @@ Public Class CadastrosTests
         Assert.Equal("I27-001", CStr(Ambiente.Consulta("SELECT [CRC] FROM [Contadores] WHERE [NomeContador] = 'TESTE I27 CONTADOR'").Rows(0)(0)))
     End Sub
 
+    ' Cadastros ▸ Contabilistas: an accountant is deleted by his CRC, letters, slash and dash
+    ' included, once the question is answered Yes
+    <Fact>
+    Public Sub ContabilistaExcluidoPeloCrc()
+        Ambiente.Consulta("INSERT INTO [Contadores] ([CRC], [NomeContador]) VALUES ('1SP123456/O-5', 'TESTE I27 CONTADOR')")
+        Tela.Respostas("Deseja excluir o Contador") = 0
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Contador)(
+            Sub() FuncoesDados.TelaCadastroContadores(False, False),
+            Sub(t)
+                GetType(FRM_Cadastro_Contador).GetMethod("SelecionaRegistro", Tela.Flags).Invoke(t, {"1SP123456/O-5", False})
+                Tela.Clica(t, "btnMenuExcluir")
+            End Sub)
+        Assert.Contains("Deseja excluir o Contador: TESTE I27 CONTADOR?", mensagens)
+        Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Contadores] WHERE [CRC] = '1SP123456/O-5'").Rows.Count)
+    End Sub
+
     ' Cadastros ▸ Funcionários: a new employee is saved with the code as password, as the
     ' screen then tells
     <Fact>
