@@ -266,6 +266,26 @@ Public Class Vendas4Tests
         Assert.Equal("52998224725", FuncoesDados.ClienteEcfNfe.CPF)
     End Sub
 
+    ' Identifica Consumidor: the birth day chosen first stays when the month is then chosen
+    <Fact>
+    Public Sub IdentificaConsumidorMantemDiaAoEscolherMes()
+        Dim dia As Object = Nothing
+        Tela.Abre(Of FRM_Cadastro_Cliente_ECFNFD)(
+            Sub()
+                Dim identifica As New FRM_Cadastro_Cliente_ECFNFD
+                identifica.ShowDialog()
+            End Sub,
+            Sub(f)
+                Dim dias = CType(Membro(f, "cboDia"), ComboBox)
+                dias.SelectedIndex = 0
+                CType(Membro(f, "cboMes"), ComboBox).SelectedIndex = 3
+                dia = dias.SelectedItem
+                ' the screen closes only once allowed, as its own way out allows it
+                f.GetType().GetField("allowClose", Flags).SetValue(f, True)
+            End Sub)
+        Assert.Equal(1, CInt(dia))
+    End Sub
+
     ' The selector's "Contingência" (the counter sale in emergency mode): both products
     ' sold are the counter's items in [Movimentação]; extra change, not offered in emergency mode,
     ' is refused with its message
