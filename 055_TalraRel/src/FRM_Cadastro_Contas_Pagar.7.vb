@@ -10,7 +10,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
         Dim i As Integer
         Dim DadosDeletado As System.Data.DataSet
         Dim s As Integer 'controle
-        Dim Contas As String
+        Dim Contas As String = ""
         Try
             ' Each early exit returns False. True is set only after the record is deleted and the
             ' grid refreshed. An exception is shown in a message box and also returns False.
@@ -85,7 +85,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
                     Next
                     ' Mid$ drops the trailing ", " left by the loop, e.g. "12, 15, " becomes "12,
                     ' 15".
-                    If MontaMsgBox("Este documento foi pago em lote, se exclui-lo, o pagamento das contas de controle " & Mid$(Contas, 1, Contas.Length - 2) & " serao cancelados, continuar ?", 5, UsarCLS.paf_nome) = vbNo Then
+                    If MontaMsgBox("Este documento foi pago em lote, se exclui-lo, o pagamento das contas de controle " & Mid$(Contas, 1, Math.Max(0, Contas.Length - 2)) & " serao cancelados, continuar ?", 5, UsarCLS.paf_nome) = vbNo Then
                         BotaoExcluir = False
                         Exit Function
                     End If
