@@ -122,7 +122,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
                 End If
                 Dim Contador_Itens_Financeiro_Nessa_Compra, Total_Fianceiro As Integer
                 Dim ds_C_Fianceira As DataSet
-                Dim Controles_Pagos_Em_Lote As String
+                Dim Controles_Pagos_Em_Lote As String = ""
                 ' A direct cash-book entry means this bill was paid alone. Saldo_Para_Recalcular
                 ' stays False, so after the entry is deleted the flow reaches Ca_Sem_Financeiro
                 ' and reverts only this bill.
@@ -146,7 +146,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
                             If C_dblCampo(txtNumeroControle.Text) = C_dblCampo(ds_C_Fianceira.Tables(0).Rows(Contador_Itens_Financeiro_Nessa_Compra).Item("Controle Conta a Pagar")) Then Continue For
                             Controles_Pagos_Em_Lote = Controles_Pagos_Em_Lote & ds_C_Fianceira.Tables(0).Rows(Contador_Itens_Financeiro_Nessa_Compra).Item("Controle Conta a Pagar") & ", "
                         Next Contador_Itens_Financeiro_Nessa_Compra
-                        If MontaMsgBox("Este documento foi pago em lote, se cancelar, o pagamento das contas de controle " & Mid(Controles_Pagos_Em_Lote, 1, Controles_Pagos_Em_Lote.Length - 2) & " tambem serao cancelados, continuar ?", 5, UsarCLS.paf_nome) <> 7 Then
+                        If MontaMsgBox("Este documento foi pago em lote, se cancelar, o pagamento das contas de controle " & Mid(Controles_Pagos_Em_Lote, 1, Math.Max(Controles_Pagos_Em_Lote.Length - 2, 0)) & " tambem serao cancelados, continuar ?", 5, UsarCLS.paf_nome) <> 7 Then
                         Else
                             Return False
                         End If
