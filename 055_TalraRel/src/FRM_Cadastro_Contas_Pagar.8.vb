@@ -62,6 +62,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
                     If PreencheGrade() = False Then Return False
                 End If
                 SelecionaRegistro(txtNumeroControle.Text, False)
+                EfetuaPgtoConta = True
             End If
 
         Catch ex As System.Exception
