@@ -37,7 +37,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
                 INICIOdata = Now.Date
                 FIMdata = DateAdd(DateInterval.Month, 1, Now)
             Else
-                INICIOdata = CDate(txtDataEmissao.Text)
+                If Trim(txtDataEmissao.Text) = "" Then INICIOdata = Now.Date Else INICIOdata = CDate(txtDataEmissao.Text)
                 FIMdata = DateAdd(DateInterval.Month, 1, CDate(txtDataVcto.Text))
             End If
 
