@@ -553,7 +553,7 @@ Partial Public Class FRM_Cadastro_Desconto
                 SelecionaRegistro(Me.txtCodigo.Text, False)
                 FrmGridLoad() '  atualiza a grade
                 ValidaSubgrupoALL()
-                Exit Function
+                Return True
             End If
 
             FrmClear() '  atualiza 
