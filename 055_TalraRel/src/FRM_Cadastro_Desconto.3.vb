@@ -723,7 +723,7 @@ Partial Public Class FRM_Cadastro_Desconto
 
             ' Focus moves to the row above the removed one. For example, removing the row at
             ' handle 3 leaves handle 2 focused.
-            itemRow = itemRow - 1
+            itemRow = Math.Max(itemRow - 1, 0)
 
             GridView1.FocusedRowHandle = itemRow
 
