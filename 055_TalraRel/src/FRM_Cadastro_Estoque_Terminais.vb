@@ -65,10 +65,9 @@ Public Class FRM_Cadastro_Estoque_Terminais
 
             VariavelGravacao = False
 
-            ' If the stock list can't be filled, the form still opens with no grid load and
-            ' without entering insert mode.
+            ' If the stock list can't be filled, the form closes.
             If Not PreencheComboBox(cbEstoque, "SELECT [Código Estoque], [Nome Estoque] FROM [Estoque Cadastro] WHERE Loja = " & ConfigLoja, "Nome Estoque", "Código Estoque") Then
-                PageLoad = True
+                PageLoad = False
                 Exit Function
             End If
 
