@@ -922,9 +922,9 @@ Public Class FRM_Cadastro_Estoque_Terminais
 
             If Not ProcuraCampoBD("Contador", "", ConexaoDados, TextSQL, TemWEB) Then VerificaRepetido = False : Exit Function
 
-            ' Retorno1 is read as the Contador found. Any value above zero means the pair already
-            ' exists, and the write is refused.
-            If CDblMister(Retorno1) > 0 Then
+            ' Retorno1 is read as the Contador found. Any value above zero other than the record's
+            ' own Contador means the pair already exists, and the write is refused.
+            If CDblMister(Retorno1) > 0 And CDblMister(Retorno1) <> CDblMister(txtContador.Text) Then
                 MontaMsgBox("Terminal " & Terminal & " com ponto de produção " & PontoProducao & " já cadastrado!", 2, paf_nome) : Exit Function
             End If
 
