@@ -490,6 +490,7 @@ Partial Public Class FRM_Cadastro_Funcionarios
                 MsgBox("Senha alterada com sucesso !", vbInformation, UsarCLS.paf_nome)
                 PasswdUpdate = True
             End If
+            frm.Dispose()
             ' Fingerprint registration runs whenever the reader is enabled in the config file,
             ' even if the password dialog was cancelled.
             If ReadConfig("Leitor Digitais", "Ativado", "0", UsarCLS.arqConfig) = "1" Then
