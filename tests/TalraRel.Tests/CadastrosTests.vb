@@ -24,7 +24,7 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [TipoNota] WHERE [Descricao] LIKE 'TESTE I27%'")
-        Ambiente.Consulta("DELETE FROM [Estoque Terminais] WHERE [Código Estoque] = 99127")
+        Ambiente.Consulta("DELETE FROM [Estoque Terminais] WHERE [Código Estoque] IN (99127, 99128)")
         Ambiente.Consulta("DELETE FROM [Estoque Cadastro] WHERE [Código Estoque] = 99127")
         Ambiente.Consulta("DELETE FROM [Plano de Contas] WHERE [Nome Conta] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Descontos Tipos] WHERE [Nome Desconto] LIKE 'TESTE I27%'")
@@ -366,6 +366,26 @@ Public Class CadastrosTests
         Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
         Dim linha = Ambiente.Consulta("SELECT [Local Produção], [Loja] FROM [Estoque Terminais] WHERE [Terminal] = 91 AND [Código Estoque] = 99127")
         Assert.Equal("COZINHA", CStr(linha.Rows(0)("Local Produção")))
+    End Sub
+
+    ' Cadastros ▸ Terminais x Estoque: a terminal's production point is moved to another stock
+    ' location, its terminal and production point kept
+    <Fact>
+    Public Sub TerminalEstoqueTrocaDeEstoqueGravada()
+        Ambiente.Consulta("INSERT INTO [Estoque Cadastro] ([Código Estoque], [Nome Estoque], [Loja]) VALUES (99127, 'TESTE I27 DEPOSITO', 1), (99128, 'TESTE I27 ADEGA', 1)")
+        Ambiente.Consulta("Execute Estoque_Terminais_Inserir '2024-01-02 10:00:00', 'ADMINISTRADOR', 91, 'COZINHA', 99127, 1")
+        Dim contador = CStr(Ambiente.Consulta("SELECT [Contador] FROM [Estoque Terminais] WHERE [Terminal] = 91 AND [Código Estoque] = 99127").Rows(0)(0))
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Estoque_Terminais)(
+            Sub() FuncoesDados.TelaCadastroTerminaisEstoque(False, False),
+            Sub(t)
+                ' the row picked in the list
+                GetType(FRM_Cadastro_Estoque_Terminais).GetMethod("SelecionaRegistro", Tela.Flags).Invoke(t, {contador, False})
+                Dim estoque = CType(Tela.Membro(t, "cbEstoque"), ComboBox)
+                estoque.SelectedIndex = estoque.FindStringExact("TESTE I27 ADEGA")
+                Tela.Clica(t, "btnMenuGravar")
+            End Sub)
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("já cadastrado") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(99128D, CDec(Ambiente.Consulta("SELECT [Código Estoque] FROM [Estoque Terminais] WHERE [Contador] = " & contador).Rows(0)(0)))
     End Sub
 
     ' Cadastros ▸ Tipo de Nota: a new outgoing invoice type that moves stock is saved
