@@ -23,6 +23,7 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [IBGE Municipio] WHERE [MUNICIPIO] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Credor] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Relacionamento Financeiro] WHERE [Codigo Conta Financeira] = 9127")
         Ambiente.Consulta("DELETE FROM [TipoNota] WHERE [Descricao] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Estoque Terminais] WHERE [Código Estoque] IN (99127, 99128)")
         Ambiente.Consulta("DELETE FROM [Estoque Cadastro] WHERE [Código Estoque] = 99127")
@@ -404,6 +405,24 @@ Public Class CadastrosTests
         Dim linha = Ambiente.Consulta("SELECT [Saida], [ControlaEstoque] FROM [TipoNota] WHERE [Descricao] = 'TESTE I27 VENDA'")
         Assert.Equal(1D, CDec(linha.Rows(0)("Saida")))
         Assert.True(CBool(linha.Rows(0)("ControlaEstoque")))
+    End Sub
+
+    ' Cadastros ▸ Contas a Pagar: the payment of a bill paid from a financial account in a batch
+    ' that holds this bill alone is cancelled: the screen asks whether to cancel the batch
+    <Fact>
+    Public Sub ContaPagaEmLoteSozinhaPedeCancelamento()
+        Ambiente.Consulta("INSERT INTO [Contas a Pagar] ([Loja], [Credor], [Valor], [Pagamento], [Código Conta], [Valor Pagamento]) VALUES (1, 'TESTE I27 FORNECEDOR', 250, 1, 9127, 250)")
+        Dim controle = CStr(Ambiente.Consulta("SELECT [N Controle] FROM [Contas a Pagar] WHERE [Credor] = 'TESTE I27 FORNECEDOR'").Rows(0)(0))
+        Ambiente.Consulta("Execute Relacionamento_Financeiro_Insert 9127, 55, " & controle & ", 1, NULL")
+        Tela.Respostas("Este documento foi pago com recursos") = 0
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Contas_Pagar)(
+            Sub() FuncoesDados.TelaCadastroContasPagar(False, False),
+            Sub(t)
+                GetType(FRM_Cadastro_Contas_Pagar).GetMethod("SelecionaRegistro", Tela.Flags).Invoke(t, {controle, False})
+                Tela.Clica(t, "btnMenuCancelaPgto")
+            End Sub)
+        ' answered No (its default), so nothing is cancelled here
+        Assert.True(mensagens.Any(Function(m) m.StartsWith("Este documento foi pago em lote")), String.Join(" / ", mensagens))
     End Sub
 
     ' Cadastros ▸ Contas a Pagar: a new bill with its creditor, dates, value and accounts is saved
