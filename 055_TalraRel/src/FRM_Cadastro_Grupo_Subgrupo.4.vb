@@ -94,11 +94,15 @@ Partial Public Class FRM_Cadastro_Grupo_Subgrupo
                     ' The image file is found by the description as its file name, and it is shown
                     ' only when Exibir is checked. chkExibir must therefore be set before this
                     ' point, as it is above.
+                    Dim imgAnterior As Image = Me.PButtonTouch.Image
                     If Arquivo.Exists And chkExibir.Checked = True Then
-                        Me.PButtonTouch.Image = Image.FromFile("c:\ms\misterchefnet\imagens\" & ds.Tables(0).Rows(0)("Descrição") & ".jpg")
+                        Using imgArquivo As Image = Image.FromFile("c:\ms\misterchefnet\imagens\" & ds.Tables(0).Rows(0)("Descrição") & ".jpg")
+                            Me.PButtonTouch.Image = New Bitmap(imgArquivo)
+                        End Using
                     Else
                         Me.PButtonTouch.Image = Nothing
                     End If
+                    If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
                 End If
                 'Descrição
                 If chkExibir.Checked = True Then
@@ -134,7 +138,9 @@ Partial Public Class FRM_Cadastro_Grupo_Subgrupo
             txtOperador.Text = UsarCLS.ConfigUsuarioNome
             EmBranco(txtDataAtualizacao)
             EmBranco(PButtonTouch)
+            Dim imgAtual As Image = PButtonTouch.Image
             PButtonTouch.Image = Nothing
+            If imgAtual IsNot Nothing Then imgAtual.Dispose()
             EmBranco(lblCodigo)
             EmBranco(txtOrdem)
             EmBranco(txtDescricao)
