@@ -229,7 +229,9 @@ Partial Public Class FRM_Cadastro_Grupo_Subgrupo
             archLOAD = ProcuraArquivo(nomeArquivo, "C:\Ms\SelleRioNet", "jpeg files (*.jpg)|*.jpg")
             ' If no file is chosen, nothing changes and the function returns False.
             If Not archLOAD = "" Then
+                Dim imgAnterior As Image = PButtonTouch.Image
                 PButtonTouch.Image = Nothing
+                If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
                 Const caminho As String = "C:\Ms\SelleRioNet\imagens\"
                 ' A stored picture with the same name is deleted first. If the delete fails, the
                 ' copy is never attempted and the function returns False.
