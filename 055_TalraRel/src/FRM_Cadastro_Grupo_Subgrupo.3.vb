@@ -462,12 +462,9 @@ Partial Public Class FRM_Cadastro_Grupo_Subgrupo
 
             End If
 
-            ' The main record is written first; dependent tables are renamed in a second batch
-            ' only if this succeeds, so a failed update leaves them untouched.
-            If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, arzQuery, UsarCLS.TemWEB) = False Then Exit Function
-
-            FrmEvento()
-
+            ' The main record and the dependent tables are renamed together in one transaction,
+            ' so either all are saved or none is.
+            Dim arzRegistro As String = arzQuery
 
             arzQuery = Nullo
 
@@ -499,12 +496,11 @@ Partial Public Class FRM_Cadastro_Grupo_Subgrupo
 
             End If
 
-            ' The batch is sent only when at least one dependent table needs the new name.
-            If UpdateSub = True Or UpdateSubOBS = True Or UpdateSubDesc = True Then
+            ' When no dependent table needs the new name, only the main record is sent.
+            arzQuery = "SET XACT_ABORT ON; BEGIN TRANSACTION; " & arzRegistro & ";" & arzQuery & " COMMIT TRANSACTION; SET XACT_ABORT OFF;"
+            If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, arzQuery, UsarCLS.TemWEB) = False Then Exit Function
 
-                If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, arzQuery, UsarCLS.TemWEB) = False Then Exit Function
-
-            End If
+            FrmEvento()
 
             Return True
 
