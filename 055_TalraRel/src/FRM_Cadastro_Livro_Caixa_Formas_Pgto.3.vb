@@ -144,7 +144,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa_Formas_Pgto
             SelecionaRegistro(Codigo, False)
             ' The record is loaded before the focus moves, so the fields match the newly focused
             ' row.
-            GridView2.FocusedRowHandle = Row + 1
+            Row = Row + 1
+            GridView2.FocusedRowHandle = Row
 
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
