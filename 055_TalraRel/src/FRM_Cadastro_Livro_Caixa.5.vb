@@ -414,6 +414,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             ' True marks the entry as cleared.
             CompensaRegistroUM(True)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, UsarCLS.paf_nome)
         End Try
     End Sub
 
