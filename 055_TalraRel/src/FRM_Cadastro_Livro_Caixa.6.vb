@@ -71,7 +71,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
         Try
             CompensaRegistroMultiplo()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, UsarCLS.paf_nome)
         End Try
     End Sub
     Private Function CompensaRegistroMultiplo() As Boolean
@@ -151,6 +151,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
         Try
             BtGravaRegistro(False)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, UsarCLS.paf_nome)
         End Try
     End Sub
     Private Function BtGravaRegistro(ByVal Compensar As Boolean) As Boolean
@@ -224,6 +225,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
         Try
             BotaoExcluir()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, UsarCLS.paf_nome)
         End Try
     End Sub
     Private Function BotaoExcluir() As Boolean
