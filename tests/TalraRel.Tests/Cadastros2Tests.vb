@@ -482,6 +482,29 @@ Public Class Cadastros2Tests
         Assert.Equal("APLICATIVOS", CStr(linha.Rows(0)("Plano Contas 2")))
     End Sub
 
+    ' Cadastros ▸ Integração Pedidos Online: with another channel listed, a new one saved with no
+    ' more to add is the one the screen then shows
+    <Fact>
+    Public Sub IntegracaoPedidosOnlineGravadaFicaNaTela()
+        Ambiente.Consulta("INSERT INTO [IntegracaoPedidosOnline] ([CodigoIntegracao], [NomeIntegracao], [Loja], [GerarContasAPagar]) VALUES (96, 'TESTE I27 BALCAO', 1, 0)")
+        Tela.Respostas("Deseja cadastrar mais fichas?") = 1
+        Dim nome As String = Nothing
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Integracao_PedidosOnline)(
+            Sub() FuncoesDados.TelaCadastroIntegracaoPedidosOnline(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtCodigo"), Control).Text = "97"
+                CType(Tela.Membro(t, "txtNomeIntegracao"), Control).Text = "TESTE I27 DELIVERY"
+                CType(Tela.Membro(t, "txtPlano1"), Control).Text = "RECEITAS"
+                CType(Tela.Membro(t, "txtPlano2"), Control).Text = "APLICATIVOS"
+                CType(Tela.Membro(t, "chkGerarContasAPagar"), CheckBox).Checked = False
+                Tela.Clica(t, "btnMenuNovo")
+                nome = CType(Tela.Membro(t, "txtNomeIntegracao"), Control).Text
+            End Sub)
+        Assert.True(SemErro(mensagens), String.Join(" / ", mensagens))
+        Assert.Equal("TESTE I27 DELIVERY", nome)
+    End Sub
+
     ' Copy to the other stores (multi-store licence, copying registrations on): the
     ' composition just saved is copied, on "Todas" of the copy question, to the operator's other
     ' store that sells the product
