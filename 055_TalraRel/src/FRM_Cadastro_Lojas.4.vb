@@ -143,7 +143,7 @@ Partial Public Class FRM_Cadastro_Lojas
             cod = GridView2.GetRowCellDisplayText(rowNumber - 1, "Código Loja")
             seleciona(cod, False)
             GridView2.FocusedRowHandle = rowNumber - 1
-            anterior = False
+            anterior = True
         Catch err As Exception
             MsgBox(err.Message)
         End Try
