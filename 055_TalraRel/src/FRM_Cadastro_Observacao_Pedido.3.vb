@@ -373,7 +373,7 @@ Partial Public Class FRM_Cadastro_Observacao_Pedido
             Cmd = Cmd & "Execute Produtos_Carrega_Subgrupos "
             Cmd = Cmd & Formata_Numerico_Dados(UsarCLS.ConfigLoja)
             Cmd = Cmd & "," & Formata_Texto_Dados("")
-            Dim TabelaRetorno As New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
+            Using TabelaRetorno As New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
             Dim ComandoRetorno As New SqlClient.SqlCommand(Cmd, TabelaRetorno)
             TabelaRetorno.Open()
             Dim inf As SqlClient.SqlDataReader
@@ -386,6 +386,7 @@ Partial Public Class FRM_Cadastro_Observacao_Pedido
             Loop
             inf.Close()
             TabelaRetorno.Close()
+            End Using
             If ModoCarregamentoGrade2() = False Then
                 IncluirTodosSubgrupos = False
                 Exit Function
