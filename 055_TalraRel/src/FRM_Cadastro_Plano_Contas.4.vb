@@ -371,7 +371,8 @@ Partial Public Class FRM_Cadastro_Plano_Contas
                 Exit Function
             End If
             'Insere
-            If UsarCLS.PlanoContaInsert(UsarCLS.ConexaoDados, Guid.NewGuid().ToString, txtNomePlano.Text, UsarCLS.ConfigUsuarioNome, txt1ou2.Text, txtEsperado.Text, False, UsarCLS.TemWEB, cbGrupoDRE.Text) = False Then Exit Function
+            arzGUID = Guid.NewGuid().ToString
+            If UsarCLS.PlanoContaInsert(UsarCLS.ConexaoDados, arzGUID, txtNomePlano.Text, UsarCLS.ConfigUsuarioNome, txt1ou2.Text, txtEsperado.Text, False, UsarCLS.TemWEB, cbGrupoDRE.Text) = False Then Exit Function
             'nulo
             FrmNullo()
             'formata grade
