@@ -585,7 +585,7 @@ Partial Public Class FRM_Cadastro_Plano_Contas
                 ' The combo is reloaded after linking and the linked account leaves it, so the
                 ' list shrinks by one. If the last item was chosen, step back one index.
                 ' Example: 5 items with index 4 chosen leaves 4 items, so index 3 is restored.
-                If IdxCid + 1 = cbPlanos2.Items.Count Then
+                If IdxCid + 1 = cbPlanos2.Items.Count And CDbl(NumeroPlano) = 1 Then
                     IdxCid = IdxCid - 1
                 End If
                 ' Only level-1 accounts can own links. If NumeroPlano is not numeric, CDbl
@@ -714,7 +714,7 @@ Partial Public Class FRM_Cadastro_Plano_Contas
                         End If
 
                         'COLOCA O FOCO SOBRE O PRÓXIMO ITEM VINCULADO ( NÃO PERMITE VÍNCULOS DUPLICADOS )
-                        arzRow = arzRow - 1
+                        If arzRow > 0 Then arzRow = arzRow - 1
                         GridView1.FocusedRowHandle = arzRow
                         PlanoDelete2 = True
                     End If
