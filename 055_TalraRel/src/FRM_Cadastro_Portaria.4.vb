@@ -403,6 +403,7 @@ Loop1:
                 txtFidelidade.Text = UsarCLS.ClienteNumeroCFG
                 FrmEvento()
                 CarregaFidelidade(True)
+                ClienteEncontra = True
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
