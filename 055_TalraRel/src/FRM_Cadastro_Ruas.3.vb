@@ -292,6 +292,7 @@ Partial Public Class FRM_Cadastro_Ruas
                     Exit For
                 End If
             Next
+            FinalizaGravacao = True
 
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
