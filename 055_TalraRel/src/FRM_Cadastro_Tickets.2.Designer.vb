@@ -813,7 +813,7 @@ Partial Public Class FRM_Cadastro_Tickets
         Me.ColunaDesconto.DisplayFormat.FormatString = "###,##0.00"
         Me.ColunaDesconto.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ColunaDesconto.FieldName = "Desconto"
-        Me.ColunaDesconto.GroupFormat.FormatString = "###.###,0.00"
+        Me.ColunaDesconto.GroupFormat.FormatString = "###,##0.00"
         Me.ColunaDesconto.GroupFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ColunaDesconto.Name = "ColunaDesconto"
         Me.ColunaDesconto.OptionsColumn.AllowEdit = False
