@@ -465,6 +465,12 @@ Partial Public Class FRM_Cadastro_Tickets
                     Exit Function
                 End If
 
+                If C_dblCampo(FormataPreco(Me.txtDescontoOperadora.Text)) > C_dblCampo("100") Then
+                    MsgBox("O valor do desconto não pode ser maior que 100% !", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
+                    LimpaeFoco(txtDescontoOperadora, False)
+                    Exit Function
+                End If
+
                 If InserirRegistro() = False Then
                     BotaoInserir = False
                     Exit Function
