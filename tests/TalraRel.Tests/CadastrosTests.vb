@@ -41,6 +41,8 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Motivos Cancelamento] WHERE [Cancelamento] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Observações] WHERE [Observação] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Tickets] WHERE [Nome Ticket] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [TimesFutebol] WHERE [NomeTime] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [Nº NFe Atual] WHERE [NomeCertificado] = 'TESTE I27'")
     End Sub
 
     ' Cadastros ▸ Bairros: F3 starts a new neighbourhood, F3 again saves it with its store
@@ -92,6 +94,44 @@ Public Class CadastrosTests
         Assert.Equal(5D, CDec(linha.Rows(0)("Taxa Entrega")))
     End Sub
 
+    ' Cadastros ▸ Clientes ▸ Times: a team just saved (no more records) and then renamed is
+    ' the team renamed, not the one shown before it
+    <Fact>
+    Public Sub TimeNovoRenomeadoAposGravar()
+        Ambiente.Consulta("INSERT INTO [TimesFutebol] ([NomeTime], [CodigoLoja], [Código Loja]) VALUES ('TESTE I27 ANTIGO', 1, 1)")
+        Tela.Respostas("Deseja cadastrar mais fichas") = 1
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_TimesFutebol)(Sub() Call New FRM_Cadastro_TimesFutebol().ShowDialog(),
+            Sub(t)
+                t.GetType().GetMethod("SelecionaRegistro", Tela.Flags).Invoke(t, {"TESTE I27 ANTIGO"})
+                Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtNomeTime"), Control).Text = "TESTE I27 NOVO"
+                Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtNomeTime"), Control).Text = "TESTE I27 RENOMEADO"
+                Tela.Clica(t, "btnMenuGravar")
+            End Sub)
+        Dim times = Ambiente.Consulta("SELECT [NomeTime] FROM [TimesFutebol] WHERE [NomeTime] LIKE 'TESTE I27%' ORDER BY [NomeTime]")
+        Assert.True(times.Rows.Count = 2, String.Join(" / ", mensagens))
+        Assert.Equal("TESTE I27 ANTIGO", CStr(times.Rows(0)(0)))
+        Assert.Equal("TESTE I27 RENOMEADO", CStr(times.Rows(1)(0)))
+    End Sub
+
+    ' Cadastros ▸ Clientes ▸ Times: deleting removes the team shown, even with another team's
+    ' name typed over it
+    <Fact>
+    Public Sub TimeExcluidoEOMostrado()
+        Ambiente.Consulta("INSERT INTO [TimesFutebol] ([NomeTime], [CodigoLoja], [Código Loja]) VALUES ('TESTE I27 ANTIGO', 1, 1)")
+        Ambiente.Consulta("INSERT INTO [TimesFutebol] ([NomeTime], [CodigoLoja], [Código Loja]) VALUES ('TESTE I27 OUTRO', 1, 1)")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_TimesFutebol)(Sub() Call New FRM_Cadastro_TimesFutebol().ShowDialog(),
+            Sub(t)
+                t.GetType().GetMethod("SelecionaRegistro", Tela.Flags).Invoke(t, {"TESTE I27 ANTIGO"})
+                CType(Tela.Membro(t, "txtNomeTime"), Control).Text = "TESTE I27 OUTRO"
+                Tela.Clica(t, "btnMenuExcluir")
+            End Sub)
+        Dim times = Ambiente.Consulta("SELECT [NomeTime] FROM [TimesFutebol] WHERE [NomeTime] LIKE 'TESTE I27%'")
+        Assert.True(times.Rows.Count = 1, String.Join(" / ", mensagens))
+        Assert.Equal("TESTE I27 OUTRO", CStr(times.Rows(0)(0)))
+    End Sub
+
     ' Cadastros ▸ Fornecedores: a new supplier without a name is not saved; the screen says why
     <Fact>
     Public Sub FornecedorSemNomeRecusado()
@@ -123,6 +163,39 @@ Public Class CadastrosTests
                 Assert.Equal("", CType(Tela.Membro(t, "cbNFe_Certificado"), ComboBox).Items(0))
             End Sub)
         Assert.Empty(mensagens)
+    End Sub
+
+    ' Cadastros ▸ Lojas ▸ Lojas: a letter typed in the accountant's list saves nothing; only
+    ' Enter saves
+    <Fact>
+    Public Sub LojasTeclaNoContabilistaNaoGrava()
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Lojas)(
+            Sub() FuncoesDados.TelaCadastroLoja(False, False),
+            Sub(t) Cadastros2Tests.Tecla(t, "cbContabilista_KeyDown", "cbContabilista", Keys.A))
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' Cadastros ▸ Lojas ▸ Lojas: a store whose NF-e series is changed and then not saved (No
+    ' to the question) keeps the current NF-e numbering
+    <Fact>
+    Public Sub LojaNaoGravadaMantemNumeracaoNFe()
+        Ambiente.Consulta("INSERT INTO [IBGE Municipio] ([CODIGO IBGE], [MUNICIPIO]) VALUES (2999127, 'TESTE I27 CIDADE')")
+        Ambiente.Consulta("INSERT INTO [Nº NFe Atual] ([NomeCertificado], [Serie]) VALUES ('TESTE I27', '1')")
+        Tela.Respostas("Gravar esta ficha?") = 1
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Lojas)(
+            Sub() FuncoesDados.TelaCadastroLoja(False, False),
+            Sub(t)
+                For Each campo In New Dictionary(Of String, String) From {{"txtEmail", "loja1@teste.com.br"}, {"txtDDD", "11"}, {"txtTelefone", "55551234"}, {"txtCNPJ", "11222333000181"}, {"txtContato", "GERENTE"},
+                    {"txtEndereco", "RUA DO TESTE"}, {"txtBairro", "CENTRO"}, {"txtNumero", "100"}, {"txtCEP", "40000000"}, {"txtRazaoSocial", "LOJA 1 LTDA"}, {"txtIE", "ISENTO"}, {"txtNFe_Num_Serie", "2"}}
+                    CType(Tela.Membro(t, campo.Key), Control).Text = campo.Value
+                Next
+                CType(Tela.Membro(t, "cbEstado"), ComboBox).SelectedValue = 29
+                CType(Tela.Membro(t, "cbCidade"), ComboBox).SelectedValue = 2999127
+                CType(Tela.Membro(t, "cbCRT"), ComboBox).SelectedIndex = 1
+                Tela.Clica(t, "btnMenuGravar")
+            End Sub)
+        Assert.True(mensagens.SequenceEqual({"Gravar esta ficha?"}), String.Join(" / ", mensagens))
+        Assert.Equal(1, Ambiente.Consulta("SELECT [Serie] FROM [Nº NFe Atual] WHERE [NomeCertificado] = 'TESTE I27'").Rows.Count)
     End Sub
 
     ''' <summary>
@@ -185,6 +258,16 @@ Public Class CadastrosTests
         Dim linha = Ambiente.Consulta("SELECT [No Dias], [Desconto], [Loja] FROM [Tickets] WHERE [Nome Ticket] = 'TESTE I27 TICKET'")
         Assert.Equal(30, CInt(linha.Rows(0)("No Dias")))
         Assert.Equal(3.5D, CDec(linha.Rows(0)("Desconto")))
+    End Sub
+
+    ' Cadastros ▸ Tickets: a new meal voucher whose discount is above 100% is refused, as a
+    ' change to one is
+    <Fact>
+    Public Sub TicketNovoComDescontoAcimaDeCemRecusado()
+        Dim mensagens = Novo(Of FRM_Cadastro_Tickets)(Sub() FuncoesDados.TelaCadastroTickets(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtNomeTicket", "TESTE I27 TICKET"}, {"txtNDias", "30"}, {"txtDescontoOperadora", "150"}, {"txtTaxaBancaria", "1"}})
+        Assert.Contains("O valor do desconto não pode ser maior que 100% !", mensagens)
+        Assert.Equal(0, Ambiente.Consulta("SELECT [Desconto] FROM [Tickets] WHERE [Nome Ticket] = 'TESTE I27 TICKET'").Rows.Count)
     End Sub
 
     ' Cadastros ▸ CFOP: a new fiscal operation code is saved with its NF-e purpose
@@ -256,6 +339,40 @@ Public Class CadastrosTests
             New Dictionary(Of String, String) From {{"txtNome", "TESTE I27 REGIAO"}, {"txtDesc", "ZONA NORTE"}})
         Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando") OrElse m.Contains("Erro")), String.Join(" / ", mensagens))
         Assert.Equal("ZONA NORTE", CStr(Ambiente.Consulta("SELECT [DESC_REGIAO] FROM [Regiao] WHERE [NOME_REGIAO] = 'TESTE I27 REGIAO'").Rows(0)(0)))
+    End Sub
+
+    ' Cadastros ▸ Região: a region just saved (no more records) and then changed is saved
+    ' with the change
+    <Fact>
+    Public Sub RegiaoNovaAlteradaAposGravar()
+        Tela.Respostas("Deseja cadastrar mais fichas") = 1
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Regiao)(Sub() FuncoesDados.TelaCadastroRegiao(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtNome"), Control).Text = "TESTE I27 REGIAO"
+                CType(Tela.Membro(t, "txtDesc"), Control).Text = "ZONA NORTE"
+                Tela.Clica(t, "btnMenuNovo")
+                CType(Tela.Membro(t, "txtDesc"), Control).Text = "ZONA SUL"
+                Tela.Clica(t, "btnMenuGravar")
+            End Sub)
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("inválido") OrElse m.Contains("Comando") OrElse m.Contains("Erro")), String.Join(" / ", mensagens))
+        Assert.Equal("ZONA SUL", CStr(Ambiente.Consulta("SELECT [DESC_REGIAO] FROM [Regiao] WHERE [NOME_REGIAO] = 'TESTE I27 REGIAO'").Rows(0)(0)))
+    End Sub
+
+    ' Cadastros ▸ Região: a region renamed to another region's name is refused with the
+    ' screen's message
+    <Fact>
+    Public Sub RegiaoRenomeadaComNomeDeOutraRecusada()
+        Ambiente.Consulta("INSERT INTO [Regiao] ([CODIGO_REGIAO], [NOME_REGIAO], [DESC_REGIAO]) VALUES (99127, 'TESTE I27 NORTE', 'ZONA NORTE')")
+        Ambiente.Consulta("INSERT INTO [Regiao] ([CODIGO_REGIAO], [NOME_REGIAO], [DESC_REGIAO]) VALUES (99128, 'TESTE I27 SUL', 'ZONA SUL')")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Regiao)(Sub() FuncoesDados.TelaCadastroRegiao(False, False),
+            Sub(t)
+                t.GetType().GetMethod("SelecionaRegistro", Tela.Flags).Invoke(t, {"99127", False})
+                CType(Tela.Membro(t, "txtNome"), Control).Text = "TESTE I27 SUL"
+                Tela.Clica(t, "btnMenuGravar")
+            End Sub)
+        Assert.Contains("Já existe uma região cadastrada com esse nome!", mensagens)
+        Assert.Equal("TESTE I27 NORTE", CStr(Ambiente.Consulta("SELECT [NOME_REGIAO] FROM [Regiao] WHERE [CODIGO_REGIAO] = 99127").Rows(0)(0)))
     End Sub
 
     ' Cadastros ▸ Ruas e CEP: a street of a neighbourhood is saved with its delivery fee
@@ -348,6 +465,24 @@ Public Class CadastrosTests
             New Dictionary(Of String, String) From {{"txtNomePlano", "TESTE I27 ALUGUEL"}, {"txt1ou2", "1"}, {"txtEsperado", "1500"}})
         Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
         Assert.Equal(1, Ambiente.Consulta("SELECT [Número Plano] FROM [Plano de Contas] WHERE [Nome Conta] = 'TESTE I27 ALUGUEL'").Rows.Count)
+    End Sub
+
+    ' Cadastros ▸ Plano de Contas: a new account saved with no more records to add stays shown
+    <Fact>
+    Public Sub PlanoDeContasNovoMostradoAposGravar()
+        Dim codigo As String = Nothing
+        Tela.Respostas("Deseja cadastrar mais fichas") = 1
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Plano_Contas)(Sub() FuncoesDados.TelaCadastroPlanoContas(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "ComGravacao")) Then Tela.Clica(t, "btnMenuNovo")
+                For Each campo In New Dictionary(Of String, String) From {{"txtNomePlano", "TESTE I27 ALUGUEL"}, {"txt1ou2", "1"}, {"txtEsperado", "1500"}}
+                    CType(Tela.Membro(t, campo.Key), Control).Text = campo.Value
+                Next
+                Tela.Clica(t, "btnMenuNovo")
+                codigo = CType(Tela.Membro(t, "lblCodigoConta"), Control).Text
+            End Sub)
+        Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
+        Assert.Equal(CStr(Ambiente.Consulta("SELECT [Código Conta] FROM [Plano de Contas] WHERE [Nome Conta] = 'TESTE I27 ALUGUEL'").Rows(0)(0)), codigo)
     End Sub
 
     ' Cadastros ▸ Terminais x Estoque: a terminal's production point is tied to a stock location
