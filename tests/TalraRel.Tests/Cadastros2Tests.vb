@@ -114,6 +114,42 @@ Public Class Cadastros2Tests
         Assert.Equal("QUIOSQUE", CStr(Ambiente.Consulta("SELECT [Descricao] FROM [Modelo_Loja] WHERE [MODELOLOJA] = 'TESTE I27 MODELO'").Rows(0)(0)))
     End Sub
 
+    ' Cadastros ▸ Lojas ▸ Modelos: a model just saved (no more records) and then changed is
+    ' saved with the change
+    <Fact>
+    Public Sub ModeloLojaNovoAlteradoAposGravar()
+        Tela.Respostas("Deseja cadastrar mais fichas") = 1
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Modelo_Loja)(
+            Sub() FuncoesDados.TelaCadastroModeloLoja(False, False),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "BbMenuNovo")
+                CType(Tela.Membro(t, "txtNome"), Control).Text = "TESTE I27 MODELO"
+                CType(Tela.Membro(t, "txtDesc"), Control).Text = "QUIOSQUE"
+                Tela.Clica(t, "BbMenuNovo")
+                CType(Tela.Membro(t, "txtDesc"), Control).Text = "SHOPPING"
+                Tela.Clica(t, "BbGravar")
+            End Sub)
+        Assert.True(SemErro(mensagens), String.Join(" / ", mensagens))
+        Assert.Equal("SHOPPING", CStr(Ambiente.Consulta("SELECT [Descricao] FROM [Modelo_Loja] WHERE [MODELOLOJA] = 'TESTE I27 MODELO'").Rows(0)(0)))
+    End Sub
+
+    ' Cadastros ▸ Lojas ▸ Modelos: a model renamed to another model's name is refused with the
+    ' screen's message
+    <Fact>
+    Public Sub ModeloLojaRenomeadoComNomeDeOutroRecusado()
+        Ambiente.Consulta("INSERT INTO [Modelo_Loja] ([Id_ModeloLoja], [Codigo], [MODELOLOJA], [Descricao]) VALUES ('99127', 99127, 'TESTE I27 QUIOSQUE', 'MODELO DO TESTE')")
+        Ambiente.Consulta("INSERT INTO [Modelo_Loja] ([Id_ModeloLoja], [Codigo], [MODELOLOJA], [Descricao]) VALUES ('99128', 99128, 'TESTE I27 SHOPPING', 'MODELO DO TESTE')")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Modelo_Loja)(
+            Sub() FuncoesDados.TelaCadastroModeloLoja(False, False),
+            Sub(t)
+                t.GetType().GetMethod("SelecionaRegistro", Tela.Flags).Invoke(t, {"99127", False})
+                CType(Tela.Membro(t, "txtNome"), Control).Text = "TESTE I27 SHOPPING"
+                Tela.Clica(t, "BbGravar")
+            End Sub)
+        Assert.Contains("Já existe um modelo de loja cadastrado com esse nome!", mensagens)
+        Assert.Equal("TESTE I27 QUIOSQUE", CStr(Ambiente.Consulta("SELECT [MODELOLOJA] FROM [Modelo_Loja] WHERE [Codigo] = 99127").Rows(0)(0)))
+    End Sub
+
     ' Cadastros ▸ Lojas ▸ Lançamento de Pontos: the store and the reason typed by code
     ' (Enter) bring their names and points, and the posting is saved
     <Fact>
