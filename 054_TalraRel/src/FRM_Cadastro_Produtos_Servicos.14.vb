@@ -93,6 +93,7 @@ Partial Class FRM_Cadastro_Produtos_Servicos
             End If
 
         Catch ex As Exception
+            FrmCloseProporção()
             MsgBox(ex.Message)
         Finally
             Me.Cursor = Cursors.Default
