@@ -273,8 +273,8 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
         End If
       Catch ex As Exception
 
-        ' Failures are written to the error log without a message to the user.
-        ComCLS.cErro.GravaLogErro(ex, Me, "", False)
+        ' Failures are written to the error log and shown to the user.
+        ComCLS.cErro.GravaLogErro(ex, Me, "", True)
       End Try
     End Sub
 
