@@ -211,18 +211,20 @@ Sair:
             If UsarCLS.TemWEB = True Then
                 GridControl2.DataSource = Nothing
                 FrmErase()
+                BotaoExcluir = True
                 GoTo Sair
             Else
                 ' After deletion the grid is reloaded. An empty grid clears the form instead of
                 ' selecting a record.
+                linha = GridView2.FocusedRowHandle
                 If GradePreenche() = False Then BotaoExcluir = False : GoTo Sair
 
                 If GridView2.RowCount <> 0 Then
-                    comando = GridView2.GetRowCellDisplayText(CInt(comando), "Código Produto")
+                    comando = GridView2.GetRowCellDisplayText(CInt(linha), "Código Produto")
                     If comando = "" Then
-                        comando = CStr(GridView2.RowCount - 1)
-                        comando = GridView2.GetRowCellDisplayText(CInt(comando), "Código Produto")
-                        GridView2.FocusedRowHandle = CInt(comando)
+                        linha = GridView2.RowCount - 1
+                        comando = GridView2.GetRowCellDisplayText(CInt(linha), "Código Produto")
+                        GridView2.FocusedRowHandle = CInt(linha)
                     End If
                     SelecionaRegistro(comando, False)
                 Else
