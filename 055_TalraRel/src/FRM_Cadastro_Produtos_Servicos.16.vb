@@ -61,6 +61,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 SelecionaRegistro(CStr(GridView2.GetRowCellDisplayText(CInt(linha), "Código Produto")), False)
             End If
         Catch ex As Exception
+            FrmCloseProporção()
             MsgBox(ex.Message)
         Finally
             Cursor = Cursors.Default
@@ -124,6 +125,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 SelecionaRegistro(CStr(GridView2.GetRowCellDisplayText(CInt(linha), "Código Produto")), False)
             End If
         Catch ex As Exception
+            FrmCloseProporção()
             MsgBox(ex.Message)
         Finally
             Cursor = Cursors.Default
@@ -413,7 +415,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             Cursor = Cursors.WaitCursor
 
-            Dim CONNECTION_STRING As New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
+            Using CONNECTION_STRING As New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
             ' Only products shown on the menu, with a non-empty setor, for the current store are
             ' exported, in product code order. The store goes in as a parameter.
             Dim DB_COMMAND As New SqlClient.SqlCommand("Select * from Estoque Where [Não Exibir no Cardápio]=0 and setor<>'' and loja=@loja order by [código produto]", CONNECTION_STRING)
@@ -440,6 +442,10 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             While (DB_READER.Read())
                 If Not IsDBNull(DB_READER("Código Produto")) Then
+                    _nome = UsarCLS.Formata_Texto_Fixo("", 25, 1)
+                    _fiscal = UsarCLS.Formata_Texto_Fixo("", 50, 1)
+                    _validade1 = UsarCLS.Formata_Numero_Fixo("0", 3, 0)
+                    _preco = CDbl(0).ToString("0000.00")
                     If Not IsDBNull(DB_READER("Nome Produto")) Then
                         ' Mid caps the name at 25 characters before it is padded to a fixed width,
                         ' so longer names are cut.
@@ -511,6 +517,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Else
                 MsgBox("Arquivo C:\MS\MISTERCHEFNET\TXITENS.TXT gravado com sucesso.", 64, UsarCLS.paf_nome)
             End If
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
