@@ -21,7 +21,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             End If
             Cursor = Cursors.WaitCursor
 
-            Dim ConexaoSQL As New SqlConnection(FuncoesDados.UsarCLS.ConexaoDados)
+            Using ConexaoSQL As New SqlConnection(FuncoesDados.UsarCLS.ConexaoDados)
             ' Only products shown on the menu, with a non-empty sector and of the current store,
             ' are exported, in code order.
             Dim MyCommand As New SqlCommand("Select * from Estoque " & _
@@ -36,8 +36,8 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Dim arquivo_dado As String = ""
             Dim arquivo_dado_setores As String = ""
 
-            ' These fields live outside the loop and are set only when their column is not NULL,
-            ' so a NULL column carries the previous product's value into this record.
+            ' These fields live outside the loop and are cleared at the start of each product, so
+            ' a NULL column leaves a blank or zero value.
             Dim DadoProduto As String = ""
             Dim DadoCodigo As String = ""
             Dim DadoReferencia As String = ""
@@ -55,6 +55,10 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 ' always passes.
                 If Not IsDBNull(MyReader("Código Produto")) Then
                     'CADASTRO PRODUTOS
+                    DadoProduto = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 22, 1)
+                    DadoSetor = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 12, 1)
+                    DadoVariavel = FuncoesDados.UsarCLS.Formata_Numero_Fixo(0, 3, 0)
+                    DadoPreco = CDbl(0).ToString("00000.00")
                     If Not IsDBNull(MyReader("Nome Produto")) Then
                         DadoProduto = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Nome Produto"), 1, 22), 22, 1)
                     End If
@@ -114,14 +118,20 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Cursor = Cursors.Default
 
             ' Each file is written whole from the text built in memory. A failed write shows an
-            ' error, but the run goes on.
+            ' error, the run goes on, and success is reported only when both were written.
+            Dim gravado As Boolean = True
             If FuncoesDados.UsarCLS.Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\CADTXT.txt", arquivo_dado) = False Then
                 MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\CADTXT.txt", 16, FuncoesDados.UsarCLS.paf_nome)
+                gravado = False
             End If
             If FuncoesDados.UsarCLS.Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\SETORTXT.txt", arquivo_dado_setores) = False Then
                 MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\SETORTXT.txt", 16, FuncoesDados.UsarCLS.paf_nome)
+                gravado = False
             End If
-            MsgBox("Arquivos C:\MS\MISTERCHEFNET\CADTXT.TXT e C:\MS\MISTERCHEFNET\SETORES.TXT gravados com sucesso.", 64, FuncoesDados.UsarCLS.paf_nome)
+            If gravado Then
+                MsgBox("Arquivos C:\MS\MISTERCHEFNET\CADTXT.TXT e C:\MS\MISTERCHEFNET\SETORES.TXT gravados com sucesso.", 64, FuncoesDados.UsarCLS.paf_nome)
+            End If
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -160,7 +170,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Cursor = Cursors.WaitCursor
 
 
-            Dim ConexaoSQL As New SqlConnection(FuncoesDados.UsarCLS.ConexaoDados)
+            Using ConexaoSQL As New SqlConnection(FuncoesDados.UsarCLS.ConexaoDados)
             ' Same product filter as the other scale export.
             Dim MyCommand As New SqlCommand("Select * from Estoque " & _
                                             "Where [Não Exibir no Cardápio]=0 and " & _
@@ -172,8 +182,8 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Dim MyReader As SqlClient.SqlDataReader
 
             Dim arquivo_dado As String = ""
-            ' As in the other export, a NULL column leaves the previous product's value in these
-            ' fields.
+            ' As in the other export, these fields are cleared at the start of each product, so a
+            ' NULL column leaves a blank or zero value.
             Dim Codigo As String = ""
             Dim Descricao As String = ""
             Dim DadoReferencia As String = ""
@@ -192,6 +202,12 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
                 If Not IsDBNull(MyReader("Código Produto")) Then
                     'CADASTRO PRODUTOS
+                    Descricao = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 20, 1)
+                    DadoSetor = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 25, 1)
+                    DadoValidadeDesconto = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 5, 1)
+                    DadoReceita = FuncoesDados.UsarCLS.Formata_Numero_Fixo(0, 2, 0)
+                    DadoVariavel = FuncoesDados.UsarCLS.Formata_Numero_Fixo(0, 3, 0)
+                    DadoPreco = CDbl(0).ToString("000000.00")
                     If Not IsDBNull(MyReader("Nome Produto")) Then
                         Descricao = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Nome Produto"), 1, 20), 20, 1)
                     End If
@@ -238,16 +254,13 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                     End If
 
                     ' Same rule with a four-digit field, so 9999 is written and 10000 is skipped.
-                    ' Each kept product gets a fixed-width record starting "0102", then a
-                    ' space-separated block.
+                    ' Each kept product gets one line of space-separated fields.
                     Dim id_baleado As Long = Util.Numero.c_double(MyReader("Código Produto"))
                     'CASO SEJA MENOR DO DEU ou igual grava a balança
                     If Len(CStr(id_baleado).Trim) <= 4 Then
 
                         'CADASTRO PARA A BALANÇA
-                        arquivo_dado = arquivo_dado + "0102" & DadoUnidadeDefault + Codigo + Replace(DadoPreco, ",", "") + DadoVariavel + Descricao + Space(25) + DadoReferencia + Space(50) + Space(50) + Space(50) + Space(50) + FuncoesDados.UsarCLS.PulaLinhaImpressao
-                        ' The space-separated block follows the fixed-width record, led by the RF
-                        ' marker, with single spaces between fields.
+                        ' The line is led by the RF marker, with single spaces between fields.
                         arquivo_dado = arquivo_dado + _
                                     CodigoRF + " " + _
                                     Codigo + " " + _
@@ -257,7 +270,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                                     DadoVariavel + " " + _
                                     DadoValidadeDesconto + " " + _
                                     DadoReceita + " " + _
-                                    DadoSetor
+                                    DadoSetor + FuncoesDados.UsarCLS.PulaLinhaImpressao
 
 
                     End If
@@ -269,8 +282,10 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             If FuncoesDados.UsarCLS.Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\PRODUTOS.TXT", arquivo_dado) = False Then
                 MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT", 16, FuncoesDados.UsarCLS.paf_nome)
+            Else
+                MsgBox("Arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT gravado com sucesso.", 64, FuncoesDados.UsarCLS.paf_nome)
             End If
-            MsgBox("Arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT gravado com sucesso.", 64, FuncoesDados.UsarCLS.paf_nome)
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -332,9 +347,9 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 Exit Function
             End If
 
-            ' Only a quantity of zero or less may be removed, so the user must first move or zero
-            ' the stock. Display text that is not numeric makes CDbl throw, and the catch logs it.
-            If CDbl(GridView4.GetRowCellDisplayText(GridView4.FocusedRowHandle, "Quantidade Estoque")) > 0 Then
+            ' Only a quantity of zero may be removed, so the user must first move or zero the
+            ' stock. Display text that is not numeric makes CDbl throw, and the catch logs it.
+            If CDbl(GridView4.GetRowCellDisplayText(GridView4.FocusedRowHandle, "Quantidade Estoque")) <> 0 Then
                 MsgBox("Quantidade do produto maior que zero, não é possível remover do estoque auxiliar!" & Chr(13) & "Para isso transfira sua quantidade para o estoque central ou faça um inventário deixando sua quantidade igual a zero!", MsgBoxStyle.Exclamation, FuncoesDados.UsarCLS.paf_nome)
                 Exit Function
             End If
@@ -433,7 +448,8 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 End If
             End If
         Catch ex As Exception
-
+            FuncoesDados.UsarCLS.MontaMsgErro(ex.Message, True)
+            FuncoesDados.UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
