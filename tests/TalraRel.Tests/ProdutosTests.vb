@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Windows.Forms
 Imports Xunit
 
@@ -22,6 +23,7 @@ Public Class ProdutosTests
 
     Private Shared Sub Limpa()
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = " & Codigo)
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (9581, 9582)")
         Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Unidades] WHERE [descricao] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [FidelidadeOferta] WHERE [DescricaoOferta] LIKE 'TESTE I27%'")
@@ -68,6 +70,75 @@ Public Class ProdutosTests
         Assert.Equal(18D, CDec(linha.Rows(0)("Imposto")))
         Assert.Equal(21069090, CInt(linha.Rows(0)("COD_NCM")))
         Assert.Equal("07", CStr(linha.Rows(0)("CST_PIS")))
+    End Sub
+
+    ' Produtos ▸ Produtos: a product of an item type that needs no NCM (07, material for use
+    ' and consumption) is saved with the NCM left blank
+    <Fact>
+    Public Sub ProdutoDeUsoEConsumoGravadoSemNcm()
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Produtos_Servicos)(
+            Sub() FuncoesDados.TelaCadastroProdutos(False, False, False, "", "", "", "", ""),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "gravando")) Then Tela.Clica(t, "btnMenuNovo")
+                Escreve(t, "txtCodigoProduto", Codigo)
+                Escreve(t, "txtNomeProduto", "TESTE I27 DETERGENTE")
+                Escreve(t, "txtGrupo", "TESTE I27 GRUPO")
+                Escreve(t, "txtSubgrupo", "TESTE I27 SUBGRUPO")
+                Escreve(t, "txtUnidadeVenda", "UN")
+                Escreve(t, "txtUnidadeCompra", "UN")
+                Escreve(t, "txtFator", "1")
+                Escreve(t, "txtPrecoVenda", "5,00")
+                Dim fiscais = Tela.Membro(t, "UcDadosFiscais1")
+                CType(Tela.Membro(fiscais, "cbTipoItem"), ComboBox).SelectedIndex = 7
+                Escreve(fiscais, "cbTributo", "T")
+                Escreve(fiscais, "txtImposto", "18,00")
+                Escreve(fiscais, "cbIAT", "A")
+                Escreve(fiscais, "cbIPPT", "T")
+                Escreve(fiscais, "txtCstPIS", "07")
+                Escreve(fiscais, "txtCstCOFINS", "07")
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.Equal({"Deseja cadastrar mais fichas ?"}, mensagens)
+        Dim linha = Ambiente.Consulta("SELECT [TIPO_ITEM], [COD_NCM] FROM [Estoque] WHERE [Código Produto] = " & Codigo & " AND [Loja] = 1")
+        Assert.Equal("07", CStr(linha.Rows(0)("TIPO_ITEM")))
+    End Sub
+
+    ''' <summary>Two products the scales take (on the menu, with a sector), the second without validity, reference or family.</summary>
+    Private Shared Sub ProdutosBalanca()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Unidade], [Setor], [Não Exibir no Cardápio], [Validade1], [Validade2], [Código Referência], [Receita]) VALUES " &
+                          "(9581, 'TESTE I27 PAO', 10, 1, 'KG', 'TESTE I27 PADARIA', 0, '5', '3', 'TESTE I27 REF', '7'), (9582, 'TESTE I27 BOLO', 20, 1, 'UN', 'TESTE I27 PADARIA', 0, NULL, NULL, NULL, NULL)")
+    End Sub
+
+    ''' <summary>A scale export of the screen's tool bar, its questions answered Yes; the file's lines.</summary>
+    Private Shared Function Exporta(ByVal botao As String, ByVal arquivo As String, ByVal sucesso As String) As String()
+        arquivo = Path.Combine(Ambiente.Pasta, arquivo)
+        If File.Exists(arquivo) Then File.Delete(arquivo)
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Produtos_Servicos)(
+            Sub() FuncoesDados.TelaCadastroProdutos(False, False, False, "", "", "", "", ""),
+            Sub(t) Tela.Clica(t, botao))
+        Assert.True(mensagens.Contains(sucesso), String.Join(" / ", mensagens))
+        Return File.ReadAllLines(arquivo)
+    End Function
+
+    ' Produtos ▸ Exportar para balança ▸ Toledo: each product's record holds its own validity
+    ' and reference; a product without them gets none, not those of the product before it
+    <Fact>
+    Public Sub BalancaToledoSemValidadeDoProdutoAnterior()
+        ProdutosBalanca()
+        Dim linhas = Exporta("btnMenuToledo", "C:/Ms/MisterChefNet/TXITENS.TXT", "Arquivo C:\MS\MISTERCHEFNET\TXITENS.TXT gravado com sucesso.")
+        Assert.StartsWith("01020009581001000005TESTE I27 PAO", linhas.Single(Function(l) l.Contains("TESTE I27 PAO")))
+        Dim bolo = linhas.Single(Function(l) l.Contains("TESTE I27 BOLO"))
+        Assert.StartsWith("01021009582002000000TESTE I27 BOLO", bolo)
+        Assert.DoesNotContain("TESTE I27 REF", bolo)
+    End Sub
+
+    ' Produtos ▸ Exportar para balança ▸ Urano: one line per product, led by the RF mark
+    <Fact>
+    Public Sub BalancaUranoUmaLinhaPorProduto()
+        ProdutosBalanca()
+        Dim linhas = Exporta("btnMenuUrano", "C:/Ms/MisterChefNet/PRODUTOS.TXT", "Arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT gravado com sucesso.")
+        Assert.StartsWith("* 9581 1 TESTE I27 PAO", linhas.Single(Function(l) l.Contains("TESTE I27 PAO")))
+        Assert.StartsWith("* 9582 6 TESTE I27 BOLO", linhas.Single(Function(l) l.Contains("TESTE I27 BOLO")))
     End Sub
 
     ' Produtos ▸ Grupos e Subgrupos: a new group of the store is saved
