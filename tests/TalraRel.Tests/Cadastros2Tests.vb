@@ -218,6 +218,25 @@ Public Class Cadastros2Tests
         Assert.True(CBool(linha.Rows(0)(1)))
     End Sub
 
+    ' Cadastros ▸ Tipo de Nota - Configurações: a note type configured without a taxed CFOP is
+    ' shown whole when chosen (its operation nature loaded)
+    <Fact>
+    Public Sub TipoNotaSemCfopTributadoCarregada()
+        Ambiente.Consulta("INSERT INTO [TipoNota] ([Codigo], [Descricao], [Saida]) VALUES (99127, 'TESTE I27 REMESSA', 1)")
+        Ambiente.Consulta("INSERT INTO [TIPONF_CFOP] ([CodigoTipoNota], [ID_TIPO_NOTA], [NATUREZA_OPERACAO]) VALUES (99127, 99127, 'TESTE I27 CONSERTO')")
+        Dim natureza As String = ""
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Tipo_Nota_CFOP)(
+            Sub() FuncoesDados.TelaCadastroTipoNotaCFOP(False, False),
+            Sub(t)
+                Dim tipos = CType(Tela.Membro(t, "cBoxTipoNota"), ComboBox)
+                tipos.SelectedIndex = Enumerable.Range(0, tipos.Items.Count).First(Function(i) Convert.ToString(Tela.Membro(tipos.Items(i), "DisplayMember")) = "99127 - TESTE I27 REMESSA")
+                Application.DoEvents()
+                natureza = CType(Tela.Membro(t, "txtNaturezaOp"), Control).Text
+            End Sub)
+        Assert.True(SemErro(mensagens), String.Join(" / ", mensagens))
+        Assert.Equal("TESTE I27 CONSERTO", natureza)
+    End Sub
+
     ''' <summary>A product of store 1 the test seeds.</summary>
     Private Shared Sub Produto(ByVal codigo As Long, ByVal nome As String, ByVal preco As String, Optional ByVal identificado As Boolean = False)
         Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Grupo], [Subgrupo], [Unidade], [Preço Venda], [Loja], [PERMITE_NUMIDENTIFICACAO]) " &
