@@ -155,7 +155,7 @@ Partial Public Class FRM_Cadastro_Ultima_Z
 
             If UsarCLS.TemWEB = True Then
                 GridControl2.DataSource = Nothing
-                Exit Function
+                Return True
             End If
 
             If Me.FrmGrade = False Then Exit Function
@@ -169,6 +169,7 @@ Partial Public Class FRM_Cadastro_Ultima_Z
                     End If
                 Next
             End If
+            Return True
 
         Catch ex As Exception
             MsgBox(ex.Message)
