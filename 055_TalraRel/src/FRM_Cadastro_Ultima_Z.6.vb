@@ -123,6 +123,7 @@ Partial Public Class FRM_Cadastro_Ultima_Z
                                          txtVendaLiquida.Text, _
                                          False, _
                                          True) Then Return False
+            BotaoInserir = True
             FrmNullo()
             FrmEvento()
             ' Answering No ends insert mode. Answering Yes clears the fields but keeps ComGravacao
@@ -205,6 +206,7 @@ Partial Public Class FRM_Cadastro_Ultima_Z
             If MsgBox("Gravar esse registro ?", MsgBoxStyle.YesNo, UsarCLS.paf_nome) = MsgBoxResult.No Then Exit Function
             'Grava o Registro
             If Not UpdateRegistro() Then Return False
+            BotaoGravar = True
             'Se tiver web não carrega grade
             If Not UsarCLS.TemWEB Then
                 'Carrega Grade
@@ -319,7 +321,8 @@ Partial Public Class FRM_Cadastro_Ultima_Z
             'Seleciona o Registro
             If Not SelecionaRegistro(varID, False) Then Return False
             'Seleciona a linha da grade
-            GridView2.FocusedRowHandle = arzRow + 1
+            arzRow = arzRow + 1
+            GridView2.FocusedRowHandle = arzRow
             Return True
         Catch Ex As Exception
             MsgBox(Ex.Message)
@@ -340,7 +343,8 @@ Partial Public Class FRM_Cadastro_Ultima_Z
             'Seleciona o Registro
             If Not SelecionaRegistro(GridView2.GetRowCellDisplayText(arzRow - 1, "ID"), False) Then Return False
             'Seleciona a linha da grade
-            GridView2.FocusedRowHandle = arzRow - 1
+            arzRow = arzRow - 1
+            GridView2.FocusedRowHandle = arzRow
             Return True
         Catch Ex As Exception
             MsgBox(Ex.Message)
