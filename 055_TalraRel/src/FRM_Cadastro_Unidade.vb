@@ -109,6 +109,7 @@ Public Class FRM_Cadastro_Unidade
             GridView2.FocusedRowHandle = linha
             lista = True
         Catch exc As Exception
+            MsgBox(exc.Message)
         End Try
     End Function
 
@@ -169,16 +170,18 @@ Public Class FRM_Cadastro_Unidade
             gravando = False
             habilita()
             txtSigla.ReadOnly = True
+            Dim codigo As String = lblCodigo.Text
             seleciona(0)
             If Not lista() Then finalizaGravando = False : Exit Function
             '/////////////////////////////////////////////////////////
             If GridView2.RowCount Then
                 For linha = 0 To GridView2.RowCount - 1
-                    If GridView2.GetRowCellDisplayText(linha, "id") = lblCodigo.Text Then
+                    If GridView2.GetRowCellDisplayText(linha, "id") = codigo Then
                         GridView2.FocusedRowHandle = linha
                         Exit For
                     End If
                 Next
+                seleciona(GridView2.GetRowCellDisplayText(GridView2.FocusedRowHandle, "id"))
             End If
         Catch exc As Exception
             MsgBox(exc.Message)
@@ -446,6 +449,7 @@ Public Class FRM_Cadastro_Unidade
                     If codigo <> "" Then
                         seleciona(codigo)
                         GridView2.FocusedRowHandle = linha + 1
+                        linha = linha + 1
                     End If
                 End If
             End If
