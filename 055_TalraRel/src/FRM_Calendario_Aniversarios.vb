@@ -498,6 +498,7 @@ Public Class FRM_Calendario_Aniversarios
         Dim valorwidth, valorheight As String
         Dim v_Width, h_Width, v_Height As Integer
         Dim i As Integer
+        Dim etiqueta As Integer = 0
         Dim l_Spacing As Integer = 3 ' tamanho espaçamento entre as celulas.
         Dim index, x, y, minRow, rowCount, count, p_width As Integer
         Dim G As BrickGraphics = PS.Graph
@@ -545,9 +546,9 @@ Public Class FRM_Calendario_Aniversarios
                 G.BackColor = Color.White
 
 
-                ' The column is chosen by the parity of the row index. Even rows start at x = 0
-                ' and odd rows at x = 333 + 10 = 343, as set further down.
-                If i Mod 2 = 0 Then x = 0
+                ' The column is chosen by the parity of the count of labels printed. Even labels
+                ' start at x = 0 and odd labels at x = 333 + 10 = 343, as set further down.
+                If etiqueta Mod 2 = 0 Then x = 0
 
                 G.DrawRect(New RectangleF(x, y, v_Width, v_Height), BorderSide.None, _
                            Color.White, G.BorderColor)
@@ -587,14 +588,15 @@ Public Class FRM_Calendario_Aniversarios
                 x = v_Width + l_Distancia
 
 
-                ' After an even row, y drops back by the 3 added above, so the odd label shares
-                ' its top. After an odd row, y advances by 3 + 83 + 10 = 96, which starts the next
+                ' After an even label, y drops back by the 3 added above, so the odd label shares
+                ' its top. After an odd label, y advances by 3 + 83 + 10 = 96, which starts the next
                 ' pair.
-                If i Mod 2 = 1 Then
+                If etiqueta Mod 2 = 1 Then
                     y = y + (v_Height + l_Distancia)
                 Else
                     y = y - l_Spacing
                 End If
+                etiqueta = etiqueta + 1
 
 
             End If
@@ -667,6 +669,10 @@ Public Class FRM_Calendario_Aniversarios
             PrLink.PrintingSystem.ShowMarginsWarning = False
             PrLink.CreateDocument()
             PrLink.ShowPreviewDialog()
+
+            Dim psListagem As PrintingSystem = PrLink.PrintingSystem
+            PrLink.Dispose()
+            psListagem.Dispose()
 
         Catch ex As Exception
             MsgBox(("Erro: " + ex.Message))
