@@ -189,6 +189,8 @@ Partial Public Class FRM_Calendario_Recebimento
             ClickMarcado = True
             PbMenuMarcaDesmarca.Text = "Marcar Todos"
 
+            FiltraGrade = True
+
             ' The "no records" message appears only when ExibirMsg is True. Refreshes triggered by
             ' cbTodos or by an edit pass False so they stay silent.
             If GridView1.RowCount = 0 Then
