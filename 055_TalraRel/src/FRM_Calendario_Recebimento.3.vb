@@ -474,7 +474,7 @@ Partial Public Class FRM_Calendario_Recebimento
             pfa.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             phf = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pfa)
             Figura = PictureBox1.Image
-            Relatorio.PageHeaderFooter = gr
+            Relatorio.PageHeaderFooter = phf
             Relatorio.Margins.Bottom = 70
             Relatorio.Margins.Top = 110
             Relatorio.Margins.Left = 10
