@@ -124,7 +124,7 @@ Partial Public Class FRM_Calendario_Recebimento
                 MsgBox("Lista sem dados !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, FuncoesDados.UsarCLS.paf_nome)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, FuncoesDados.UsarCLS.paf_nome)
         End Try
     End Sub
 
