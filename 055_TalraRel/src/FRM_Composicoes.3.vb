@@ -110,7 +110,7 @@ Partial Public Class FRM_Composicoes
                     End If
                 End If
                 If UsarCLS.ComposiçãoUpdate(UsarCLS.ConexaoDados, txtCodigoComposto.Text, txtCodigoProduto.Text, txtQuantidadeProduto.Text, UsarCLS.ConfigLoja, UsarCLS.ConfigUsuarioNome, Now(), UsarCLS.TemWEB, chkExibirVenda.Checked) = False Then
-                    ProdutoComposição = True
+                    MsgBox("Erro ao gravar composição !", 16, UsarCLS.paf_nome)
                     Exit Function
                 End If
             End If
