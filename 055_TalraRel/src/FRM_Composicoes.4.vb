@@ -12,7 +12,7 @@ Partial Public Class FRM_Composicoes
                 Call TelaCardapio(1, "Composto", True, UsarCLS.TemWEB, "")
                 ' An empty code means the picker was closed without a choice, so nothing changes.
                 If SeVazio(ArmazenaCodigoCardapio) Then e.Handled = False : Exit Sub
-                txtCodigoProduto.Text = ArmazenaCodigoCardapio
+                txtCodigoComposto.Text = ArmazenaCodigoCardapio
                 Call EncontraProduto(ArmazenaCodigoCardapio, True)
                 e.Handled = False
             End If
@@ -104,6 +104,7 @@ Partial Public Class FRM_Composicoes
         Try
             ComposiçãoDelete()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, UsarCLS.paf_nome)
         End Try
     End Sub
 
@@ -198,6 +199,7 @@ Partial Public Class FRM_Composicoes
         Try
             CopyComposição(True)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, UsarCLS.paf_nome)
         End Try
     End Sub
 
