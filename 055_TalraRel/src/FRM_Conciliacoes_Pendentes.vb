@@ -170,6 +170,8 @@ Public Class FRM_Conciliacoes_Pendentes
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
+        Finally
+            If Not Me.Visible Then Me.Show()
         End Try
         Return Retorno
 
