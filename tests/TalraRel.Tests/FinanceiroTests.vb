@@ -176,6 +176,57 @@ Public Class FinanceiroTests
         Assert.True(CBool(Ambiente.Consulta("SELECT [RemessaGerada] FROM [ControleRemessaDebitoAutomatico] WHERE [CodigoLoja] = " & LojaFranquia).Rows(0)(0)))
     End Sub
 
+    ' Financeiro ▸ Calendário Recebimentos ▸ Compensar Débito Automático: the bank's return
+    ' file pays the store's debit; Confirmar enters it in the cash book once, and Confirmar
+    ' again on the same row is refused as already compensated
+    <Fact>
+    Public Sub DebitoAutomaticoCompensadoUmaVez()
+        Ambiente.Consulta("UPDATE [Lojas] SET [Central] = 1 WHERE [Código Loja] = 1")
+        Ambiente.Consulta("INSERT INTO [Recebimentos] ([N Controle], [Loja], [Tipo Pagamento], [Data Vencimento], [Valor Total], [Taxa], [Valor Líquido], [Conta Depósito], [Nome Conta], [Data Caixa], [Nº Caixa], [Nº Fechamento], [Cartão], [Ticket], [Data/Hora Abertura], [Plano Contas 1], [Plano Contas 2], [Compensado], [NumeroDocumentoDebitoAutomatico]) " &
+                          "VALUES (913103, 1, 'DEBITO AUTOMATICO', CAST(GETDATE() AS date), 50, 0, 50, " & Conta & ", '" & NomeConta & "', CAST(GETDATE() AS date), 1, 7, 0, 0, GETDATE(), 'RECEITAS', 'ROYALTIES', 0, 9131)")
+        ' the return file: header A (return, bank 913, file 000001), the debit F paid (code 00) with the document in the company's field, trailer Z
+        Dim dia = Today.ToString("yyyyMMdd")
+        Dim pasta = IO.Path.Combine(Ambiente.Pasta, "C:/Ms/Misterchefnet/Retaguarda/RetornoBanco")
+        IO.Directory.CreateDirectory(pasta)
+        Dim arquivo = IO.Path.Combine(pasta, "i31-RetornoDebito.rem")
+        IO.File.WriteAllLines(arquivo, {
+            ("A2" & "12345".PadRight(20) & "LOJA 1 LTDA".PadRight(20) & "913" & "TESTE I31 BANCO".PadRight(20) & dia & "000001" & "04" & "DEBITO AUTOMATICO".PadRight(17)).PadRight(150),
+            "F" & "9131".PadRight(25) & "4321" & "99887-1".PadRight(14) & dia & "000000000005000" & "00" & "9131".PadRight(60) & "".PadRight(20) & "0",
+            ("Z" & "000003" & "00000000000005000").PadRight(150)})
+        Dim escolha As Timer = Nothing, compensacao As Timer = Nothing
+        Dim mensagens = Tela.Abre(Of FRM_Calendario_Recebimento)(
+            Sub()
+                Dim newFRM As New FRM_Calendario_Recebimento
+                newFRM.ShowDialog()
+            End Sub,
+            Sub(t)
+                compensacao = Conduz(Of FRM_Compensa_Debito_Automatico)(
+                    Sub(c)
+                        ' the file chosen in the open dialog
+                        escolha = New Timer With {.Interval = 150}
+                        AddHandler escolha.Tick, Sub()
+                                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.GetType().Name = "DialogForm").ToList()
+                                                         Dim dialogo = Tela.Membro(f, "owner")
+                                                         CType(GetType(FileDialog).GetField("fileNameComboBox", Tela.Flags).GetValue(dialogo), Control).Text = arquivo
+                                                         CType(GetType(FileDialog).GetField("openSaveButton", Tela.Flags).GetValue(dialogo), Button).PerformClick()
+                                                     Next
+                                                 End Sub
+                        escolha.Start()
+                        CType(Tela.Membro(c, "btnArquivo"), Button).PerformClick()
+                        Tela.Clica(c, "btnMenuConfirmar")
+                        Tela.Clica(c, "btnMenuConfirmar")
+                        c.Close()
+                    End Sub)
+                Tela.Clica(t, "btnMenuCompensarDebitoAutomatico")
+            End Sub)
+        compensacao.Dispose()
+        escolha?.Dispose()
+        Assert.Equal({"Confirmar Compensação?", "Registro já compensado!"}, mensagens.ToArray())
+        Assert.True(CBool(Ambiente.Consulta("SELECT [Compensado] FROM [Recebimentos] WHERE [N Controle] = 913103").Rows(0)(0)))
+        Dim livro = Ambiente.Consulta("SELECT [Entrada] FROM [Livro Caixa] WHERE [Código Conta] = " & Conta & " AND [Entrada] = 50")
+        Assert.Equal(1, livro.Rows.Count)
+    End Sub
+
     ' Financeiro ▸ Livro Caixa: a withdrawal marked as a transfer goes out of one account
     ' and into the account chosen as its destination
     <Fact>
