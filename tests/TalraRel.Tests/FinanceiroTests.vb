@@ -293,6 +293,32 @@ Public Class FinanceiroTests
         Assert.Equal(1, livro.Rows.Count)
     End Sub
 
+    ' Financeiro ▸ Calendário Recebimentos ▸ Compensar Marcados: two cheques due today,
+    ' marked in the list, are compensated together and the program says so
+    <Fact>
+    Public Sub RecebimentosMarcadosCompensadosComAviso()
+        For Each r In {"913101", "913102"}
+            Ambiente.Consulta("INSERT INTO [Recebimentos] ([N Controle], [Loja], [Tipo Pagamento], [Data Vencimento], [Valor Total], [Taxa], [Valor Líquido], [Conta Depósito], [Nome Conta], [Data Caixa], [Nº Caixa], [Nº Fechamento], [Cartão], [Ticket], [Data/Hora Abertura], [Plano Contas 1], [Plano Contas 2], [Compensado]) " &
+                              "VALUES (" & r & ", 1, 'CHEQUE', CAST(GETDATE() AS date), 50, 0, 50, " & Conta & ", '" & NomeConta & "', CAST(GETDATE() AS date), 1, 7, 0, 0, GETDATE(), 'RECEITAS', 'VENDAS', 0)")
+        Next
+        Dim mensagens = Tela.Abre(Of FRM_Calendario_Recebimento)(
+            Sub()
+                Dim newFRM As New FRM_Calendario_Recebimento
+                newFRM.ShowDialog()
+            End Sub,
+            Sub(t)
+                CType(Tela.Membro(t, "btnFiltrar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Dim grade = CType(Tela.Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                For i = 0 To grade.DataRowCount - 1
+                    If {913101, 913102}.Contains(CInt(grade.GetRowCellValue(i, "N Controle"))) Then grade.SetRowCellValue(i, "Marcar", True)
+                Next
+                Tela.Clica(t, "btnMenuCompensarMarcados")
+            End Sub)
+        Assert.Equal({"Registros compensados com sucesso !"}, mensagens.ToArray())
+        Dim compensados = Ambiente.Consulta("SELECT [Compensado] FROM [Recebimentos] WHERE [N Controle] IN (913101, 913102) ORDER BY [N Controle]")
+        Assert.Equal({True, True}, compensados.Rows.Cast(Of DataRow)().Select(Function(r) CBool(r(0))).ToArray())
+    End Sub
+
     ' Royalty bank slips (report 8, Taxa de Franquia ▸ Imprime Boleto): the slip for the
     ' store's fees goes to CobreBemX, whose licence (the vendor's file for the bank account) cannot
     ' be had, so the job ends with the program's own message and records no receivable
