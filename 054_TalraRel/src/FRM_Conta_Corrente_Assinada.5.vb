@@ -86,7 +86,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
             End If
 
             If Not arzCompleto Then
-                vSql = vSql & "AND C.[Código Cliente]=" & txtCodigo.Text & Space(1) & vbCr
+                vSql = vSql & "AND C.[Código Cliente]=" & crtNumero(txtCodigo.Text) & Space(1) & vbCr
             ElseIf Clientes <> "" Then
                 vSql = vSql & "AND C.[Código Cliente] IN " & Clientes & Space(1) & vbCr
             End If
@@ -125,7 +125,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
                         End If
 
                         If Not arzCompleto Then
-                            vSql = vSql & "AND C.[Código Cliente]=" & txtCodigo.Text & Space(1) & vbCr
+                            vSql = vSql & "AND C.[Código Cliente]=" & crtNumero(txtCodigo.Text) & Space(1) & vbCr
                         ElseIf Clientes <> "" Then
                             vSql = vSql & "AND C.[Código Cliente] IN " & Clientes & Space(1) & vbCr
                         End If
@@ -264,7 +264,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
             Else
 
                 'Imprimindo o extrato em um equipamento tipo ECF
-                ComCLS.TextoCaixaECF = ComCLS.ExpandidoECF(Config.Config_Perifericos_Modelo_ECF, Space(1) & vbCrLf & arzDefaultMSG, ComCLS.Expandido, ComCLS.Normal, "C:\ms\misterchefnet\misterchefnet.ini", "")
+                ComCLS.TextoCaixaECF = ComCLS.ExpandidoECF(Config.Config_Perifericos_Modelo_ECF, Space(1) & vbCrLf & arzDefaultMSG, ComCLS.Expandido, ComCLS.Normal, arqINI, "")
 
             End If
 
@@ -322,6 +322,9 @@ Partial Public Class FRM_Conta_Corrente_Assinada
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If dados IsNot Nothing Then dados.Close()
+            If con IsNot Nothing Then con.Close()
         End Try
 
 
