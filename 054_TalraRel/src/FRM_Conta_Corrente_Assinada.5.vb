@@ -316,7 +316,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
             If ComCLS.WriteFileIO(auxSerieImpressora, arzCabecalho & arzDefaultMSG & arzFimCorteCaixa, True) Then
                 ImprimeProdutos40Col = True
             Else
-                MsgBox("Erro ao imprimir no computador " & "(" & arzMaquina1 & ")" & vbCr & MENSAGEM_ERRO, MsgBoxStyle.YesNoCancel, Config.paf_nome)
+                MsgBox("Erro ao imprimir no computador " & "(" & arzMaquina1 & ")" & vbCr & MENSAGEM_ERRO, MsgBoxStyle.Critical, Config.paf_nome)
             End If
 
 
