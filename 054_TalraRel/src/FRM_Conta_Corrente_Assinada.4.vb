@@ -123,7 +123,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
             End If
 
             If ImprimeProdutos40Col(Config.ConexaoDadosLocal, "CAIXA", "C:\ms\misterchefnet\misterchefnet.ini", False, _
-                                    txtDataBusca1.Text, txtDataBusca2.Text, ConfigLoja, ApenasConta, _
+                                    txtDataBusca1.Text, txtDataBusca2.Text, If(cbLoja.Visible = True, cbLoja.Text, CStr(ConfigLoja)), ApenasConta, _
                                    Codigos, "") = True Then
 
                 MsgBox("Impresso OK !", MsgBoxStyle.Information, Config.paf_nome)
