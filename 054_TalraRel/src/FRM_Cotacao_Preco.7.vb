@@ -87,6 +87,7 @@ Partial Public Class FRM_Cotacao_Preco
                 ' The first failed insert ends the whole save with no prompt. Rows already
                 ' inserted stay in the database and later rows are skipped.
                 If InserirRegistro(Comando) = False Then
+                    blnGravacaoFalhou = True
                     Exit Sub
                 End If
 
@@ -100,6 +101,7 @@ Partial Public Class FRM_Cotacao_Preco
                     Comando = Comando + "," + Formata_Numerico_Dados(GridView2.GetRowCellDisplayText(E, "Loja"))
                     Comando = Comando + "," + Formata_Numerico_Dados(CStr(0))
                     If InserirRegistro(Comando) = False Then
+                        blnGravacaoFalhou = True
                         Exit Sub
                     End If
                 End If
@@ -114,6 +116,7 @@ Partial Public Class FRM_Cotacao_Preco
 
 
         Catch ex As Exception
+            blnGravacaoFalhou = True
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
             Return
