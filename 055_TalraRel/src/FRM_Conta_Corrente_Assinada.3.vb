@@ -109,6 +109,8 @@ Partial Public Class FRM_Conta_Corrente_Assinada
                         End If
                     End If
                 Loop
+                dr.Close()
+                cn.Close()
 
                 ' No till had the receipt, so the item grid stays empty but the call still counts
                 ' as done.
