@@ -265,7 +265,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
             End If
 
             If BloqueiaContaAssinada_Dados(ConexaoDados, Bloquear, chkBloqueado.Checked, txtCodigo.Text, Loja) = False Then
-                FrmBloqueia = True
+                FrmBloqueia = False
                 Exit Function
             End If
 
