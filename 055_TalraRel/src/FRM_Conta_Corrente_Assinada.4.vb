@@ -202,7 +202,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
                 End If
 
                 If Not (UsarCLS.WriteFileIO(MsgImpr, Cabecalho & Pedido_Acumulado & Pedido_Acumulado_Guilhotina, True)) Then
-                    MsgBox("Erro ao imprimir no computador (" & Maquina & ")" & Chr(13) & MENSAGEM_ERRO, 3, UsarCLS.paf_nome)
+                    MsgBox("Erro ao imprimir no computador (" & Maquina & ")" & Chr(13) & MENSAGEM_ERRO, 16, UsarCLS.paf_nome)
                     Exit Function
                 End If
             End If
