@@ -303,6 +303,8 @@ Partial Public Class FRM_Conta_Corrente_Assinada
                     ImprimeExtrato80Col = True
                 End If
             End If
+            Link1.PrintingSystem.Dispose()
+            Link1.Dispose()
 
         Catch EX As Exception
             MsgBox(EX.Message)
