@@ -384,7 +384,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
                 Exit Sub
             End If
 
-            If ImprimeProdutos40Col(UsarCLS.ConexaoDadosLocal, "CAIXA", UsarCLS.arqConfig, False, txtDataBusca1.Text, txtDataBusca2.Text, UsarCLS.ConfigLoja, True, "", "") Then
+            If ImprimeProdutos40Col(UsarCLS.ConexaoDadosLocal, "CAIXA", UsarCLS.arqConfig, False, txtDataBusca1.Text, txtDataBusca2.Text, If(cbLoja.Visible, cbLoja.Text, CStr(UsarCLS.ConfigLoja)), True, "", "") Then
                 MsgBox("Impresso OK !", 64, UsarCLS.paf_nome)
                 Exit Sub
             End If
@@ -471,7 +471,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
                 Exit Sub
             End If
 
-            If ImprimeProdutos40Col(UsarCLS.ConexaoDadosLocal, "CAIXA", UsarCLS.arqConfig, False, txtDataBusca1.Text, txtDataBusca2.Text, UsarCLS.ConfigLoja, NoSaldo, arzMembros, "") Then
+            If ImprimeProdutos40Col(UsarCLS.ConexaoDadosLocal, "CAIXA", UsarCLS.arqConfig, False, txtDataBusca1.Text, txtDataBusca2.Text, If(cbLoja.Visible, cbLoja.Text, CStr(UsarCLS.ConfigLoja)), NoSaldo, arzMembros, "") Then
                 MsgBox("Impresso OK !", 64, UsarCLS.paf_nome)
                 Exit Sub
             End If
