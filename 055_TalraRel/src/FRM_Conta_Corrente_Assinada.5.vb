@@ -499,6 +499,9 @@ Partial Public Class FRM_Conta_Corrente_Assinada
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If rdrTEMP IsNot Nothing Then rdrTEMP.Close()
+            If ConexaoLocal IsNot Nothing Then ConexaoLocal.Close()
         End Try
 
     End Function
