@@ -295,7 +295,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
 
             If SeVazio(comandoEXT) Then
 
-                MsgBox("Erro ao ler arquivo (" & arqINI & ") de impressão do ponto (" & NomePonto & ")", MsgBoxStyle.YesNoCancel, UsarCLS.paf_nome)
+                MsgBox("Erro ao ler arquivo (" & arqINI & ") de impressão do ponto (" & NomePonto & ")", MsgBoxStyle.Critical, UsarCLS.paf_nome)
                 Exit Function
 
             End If
@@ -493,7 +493,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
                 ImprimeProdutos40Col = True
                 Exit Function
             Else
-                MsgBox("Erro ao imprimir no computador (" & nCompCtrl1 & ")" & vbCr & MENSAGEM_ERRO, MsgBoxStyle.YesNoCancel, UsarCLS.paf_nome)
+                MsgBox("Erro ao imprimir no computador (" & nCompCtrl1 & ")" & vbCr & MENSAGEM_ERRO, MsgBoxStyle.Critical, UsarCLS.paf_nome)
             End If
 
 
