@@ -177,7 +177,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
                 End If
                 Pedido_Acumulado_Guilhotina += "999"
             Else
-                UsarCLS.TextoCaixaECF = UsarCLS.ExpandidoECF(UsarCLS.Config_Perifericos_Modelo_ECF, Space(1) & Chr(13) & Chr(10) & Pedido_Acumulado, UsarCLS.Expandido, UsarCLS.Normal)
+                UsarCLS.TextoCaixaECF = UsarCLS.ExpandidoECF(UsarCLS.Config_Perifericos_Modelo_ECF, Space(1) & Chr(13) & Chr(10) & Pedido_Acumulado, UsarCLS.Expandido, UsarCLS.Normal, arqINI)
             End If
 
             'Usando Cupom Fiscal

@@ -451,7 +451,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
 
                 ' On the ECF path, the text gets a leading blank line and is converted by
                 ' ExpandidoECF before it is sent.
-                UsarCLS.TextoCaixaECF = UsarCLS.ExpandidoECF(UsarCLS.Config_Perifericos_Modelo_ECF, Space(1) & vbCrLf & CaixaP, UsarCLS.Expandido, UsarCLS.Normal)
+                UsarCLS.TextoCaixaECF = UsarCLS.ExpandidoECF(UsarCLS.Config_Perifericos_Modelo_ECF, Space(1) & vbCrLf & CaixaP, UsarCLS.Expandido, UsarCLS.Normal, arqINI)
 
             End If
 
