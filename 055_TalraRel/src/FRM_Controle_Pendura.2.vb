@@ -332,14 +332,6 @@ Partial Public Class FRM_Controle_Pendura
                 txtLimite.Text = FormatNumber(Convert.ToString(Ds_Cliente.Tables(0).Rows(0)("Limite")), 2)
             End If
 
-            ' A limit of zero or below means no limit, and the field then holds text rather than a
-            ' number.
-            If FuncoesDados.CDblMister(txtLimite.Text) > 0 Then
-                txtTotalPermitido.Text = FormatNumber(FuncoesDados.CDblMister(txtLimite.Text) - FuncoesDados.CDblMister(txtTotalPendurado.Text), 2)
-            Else
-                txtTotalPermitido.Text = "Sem Limite"
-            End If
-
 
             If Not IsDBNull(Ds_Cliente.Tables(0).Rows(0)("Não aceitar Pendura")) Then
                 chkBloqueado.Checked = Convert.ToString(Ds_Cliente.Tables(0).Rows(0)("Não aceitar Pendura"))
@@ -350,6 +342,14 @@ Partial Public Class FRM_Controle_Pendura
             If CarregaGradePenduras() = False Then
                 SelecionaRegistro = True
                 Exit Function
+            End If
+
+            ' A limit of zero or below means no limit, and the field then holds text rather than a
+            ' number.
+            If FuncoesDados.CDblMister(txtLimite.Text) > 0 Then
+                txtTotalPermitido.Text = FormatNumber(FuncoesDados.CDblMister(txtLimite.Text) - FuncoesDados.CDblMister(txtTotalPendurado.Text), 2)
+            Else
+                txtTotalPermitido.Text = "Sem Limite"
             End If
 
             SelecionaRegistro = True
