@@ -88,7 +88,7 @@ CalculaTotal:
 
       ' EXECUTA ACAO DO BLOQUEIO CONTA
       If Not BloqueiaContaAssinada_Dados(UsarCLS.ConexaoDados, Bloquear, chkBloqueado.Checked, txtCodigo.Text, UsarCLS.ConfigLoja) Then
-        BloqueiaContaAssinada = True
+        BloqueiaContaAssinada = False
         Exit Function
       End If
 
