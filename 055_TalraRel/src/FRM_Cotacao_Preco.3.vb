@@ -42,11 +42,11 @@ Partial Public Class FRM_Cotacao_Preco
 
             If GBoxLojas.Visible = False Then
                 SSQL1 += "SELECT [Código Produto], [Nome Produto], Grupo, Subgrupo, [Quantidade Estoque] / [Dividido por] AS Quantidade, COALESCE (Encomendado, 0) "
-                SSQL1 += " AS Encomendado, COALESCE ([Quantidade Mínima] - (([Quantidade Estoque] / [Dividido por]) + Encomendado), 0) AS Sugestão, [Unidade Compra], "
+                SSQL1 += " AS Encomendado, COALESCE ([Quantidade Mínima] - (([Quantidade Estoque] / [Dividido por]) + COALESCE (Encomendado, 0)), 0) AS Sugestão, [Unidade Compra], "
                 SSQL1 += " [Preço Compra], COALESCE ([Fornecedor 1],0) 'Fornecedor1', COALESCE ([Fornecedor 2],0) 'Fornecedor2', COALESCE ([Fornecedor 3],0) 'Fornecedor3', COALESCE ([Fornecedor 4],0) 'Fornecedor4', [Fornecedor 4] 'Fornecedor', COALESCE ([Valor Compra],0) 'Valor', [Prazo Entrega] 'Entrega', [Condição Pagamento] 'Pagamento'"
                 SSQL1 += " FROM Estoque"
                 If cbTipoListagem.SelectedIndex = 0 Then
-                    SSQL1 += " WHERE ([Quantidade Mínima] - (([Quantidade Estoque] / [Dividido por]) + Encomendado) > 0)"
+                    SSQL1 += " WHERE ([Quantidade Mínima] - (([Quantidade Estoque] / [Dividido por]) + COALESCE (Encomendado, 0)) > 0)"
                 Else
                     SSQL1 += " WHERE ([Código Produto] IS NOT NULL)"
                 End If
