@@ -144,7 +144,7 @@ Partial Public Class FRM_Cotacao_Preco
             Next
             'VERIFICA QUAIS LOJAS FORAM SELECIONADAS
             For z = 0 To GridView5.DataRowCount - 1
-                If GridView5.GetRowCellDisplayText(z, "Marcar") = "Checked" Then
+                If GBoxLojas.Visible AndAlso GridView5.GetRowCellDisplayText(z, "Marcar") = "Checked" Then
                     For i = 0 To DataSet_Cotacao.Tables(0).Rows.Count - 1
                         If DataSet_Cotacao.Tables(0).Rows(i).Item("Loja" + GridView5.GetRowCellDisplayText(z, "Código Loja")) < 0 Then
                             DataSet_Cotacao.Tables(0).Rows(i)("Sugestão") += (-DataSet_Cotacao.Tables(0).Rows(i).Item("Loja" + GridView5.GetRowCellDisplayText(z, "Código Loja")))
@@ -190,6 +190,8 @@ Partial Public Class FRM_Cotacao_Preco
             MsgBox("Itens: " + CStr(GridView2.DataRowCount))
 
         Catch ex As Exception
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
 
         End Try
     End Sub
@@ -222,7 +224,8 @@ Partial Public Class FRM_Cotacao_Preco
         AdicionaItemLista = False
         Dim Estoque As String
         Dim SSQL As String
-        Dim i, z, Sug, x As Integer
+        Dim i, z, x As Integer
+        Dim Sug As Double
 
         UsarCLS.RotinaErro += "_AdicionaItemLista"
         Try
