@@ -16,10 +16,13 @@ Partial Public Class FRM_Cotacao_Preco
             UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Function
+    Private blnGravacaoFalhou As Boolean
+
     Private Function GravarCotacao(ByVal Exibir As Boolean) As Boolean
         GravarCotacao = False
         Try
             Cursor = Cursors.WaitCursor
+            blnGravacaoFalhou = False
             If txtCodigoCotacao.Text = "" Then
                 If Not GeraCodigoCotacao() Then
                     Exit Function
@@ -28,8 +31,11 @@ Partial Public Class FRM_Cotacao_Preco
             Else
                 Call Update_Registro_Grade(Exibir)
             End If
+            If blnGravacaoFalhou Then Exit Function
             GravarCotacao = True
         Catch ex As Exception
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -122,7 +128,7 @@ Partial Public Class FRM_Cotacao_Preco
                 sqlInsert += "," & Formata_Texto_Dados(GridView2.GetRowCellDisplayText(j, "Unidade Compra"))
 
 
-                If Not InserirRegistro(sqlInsert) Then Exit Sub
+                If Not InserirRegistro(sqlInsert) Then blnGravacaoFalhou = True : Exit Sub
                 If GBoxLojas.Visible Then
                     For I = 0 To GridView5.DataRowCount - 1
                         If GridView5.GetRowCellDisplayText(I, "Marcar") = "Checked" Then
@@ -132,7 +138,7 @@ Partial Public Class FRM_Cotacao_Preco
                             sqlInsert += "," & Formata_Numerico_Dados(GridView2.GetRowCellDisplayText(j, "Código Produto"))
                             sqlInsert += "," & Formata_Numerico_Dados(GridView5.GetRowCellDisplayText(I, "Código Loja"))
                             sqlInsert += "," & Formata_Numerico_Dados(GridView2.GetRowCellDisplayText(j, Coluna))
-                            If Not InserirRegistro(sqlInsert) Then Exit Sub
+                            If Not InserirRegistro(sqlInsert) Then blnGravacaoFalhou = True : Exit Sub
                         End If
                     Next
                 End If
@@ -145,6 +151,7 @@ Partial Public Class FRM_Cotacao_Preco
                 End If
             End If
         Catch ex As Exception
+            blnGravacaoFalhou = True
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
         End Try
