@@ -223,6 +223,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             AtualizaDatasetFornecedores()
             LimpaCotacao()
+            MenuEncomendar = True
 
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
