@@ -219,9 +219,11 @@ Public Class FRM_Desconto
         Try
             ' Percentage = amount × 100 / total. For example, 10,00 on 30,00 gives 33,33. Setting
             ' txtPorcentagem raises its TextChanged handler, which then recomputes txtReais from
-            ' the rounded percentage. Any error here is swallowed and the field keeps its old
-            ' text.
+            ' the rounded percentage, so the typed amount is put back afterwards. Any error here
+            ' is swallowed and the field keeps its old text.
+            Dim ValorDigitado As String = txtReais.Text
             txtPorcentagem.Text = FormatNumber((CDbl2(txtReais.Text) * 100) / CDbl2(txtValorConta.Text), 2)
+            txtReais.Text = ValorDigitado
 
         Catch ex As Exception
 
