@@ -44,17 +44,17 @@ Public Class FRM_Desconto_Seleciona_Tipo
 
             'CARREGA TIPOS DESCONTO PADRAO PARA AUTORIZAR DESCONTO
             If TipoDescontoCarrega(lstDesconto, 0, "X1", "DESCONTO PADRAO", 0, False) = False Then
-                FrmLoad = True
+                FrmLoad = False
                 Exit Function
             End If
             If TipoDescontoCarrega(lstDesconto, 0, "X2", "DESCONTO CLIENTE", 0, False) = False Then
-                FrmLoad = True
+                FrmLoad = False
                 Exit Function
             End If
 
             'SELECIONA TIPO DE DESCONTO DA INSENTIVADO
             If SelecionaTipoDesconto(UsarCLS.ConexaoDados, lstDesconto) = False Then
-                FrmLoad = True
+                FrmLoad = False
                 Exit Function
             End If
 
