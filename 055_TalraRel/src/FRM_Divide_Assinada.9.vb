@@ -617,6 +617,7 @@ Partial Public Class FRM_Divide_Assinada
             End If
             ' ShowDialog is modal, so the code below runs only after the window closes.
             frm.ShowDialog()
+            frm.Dispose()
 
             ' An empty UsarCLS.ClienteNumeroCFG after the window closes counts as no selection.
             ' The row is left as it was, and the result is still True.
