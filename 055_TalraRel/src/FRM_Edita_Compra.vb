@@ -379,7 +379,7 @@ sai:
             If UsarCLS.LeDadoArquivoIni("Sintegra", "FornecedorInscricao", "0", "C:\Ms\Misterchefnet\Misterchefnet.ini") = "1" Then
                 If Trim(txtIEFornecedor.Text) = "" Then
                     MsgBox("Inscrição estadual do fornecedor em branco !", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
-                    LimpaeFoco(txtCNPJFornecedor, False)
+                    LimpaeFoco(txtIEFornecedor, False)
                     Exit Function
                 End If
             End If
