@@ -95,6 +95,34 @@ Public Class Estoque3Tests
         Assert.Equal(6D, CDec(Ambiente.Consulta("SELECT [Encomendado] FROM [Estoque] WHERE [Código Produto] = " & Produto1 & " AND [Loja] = 1").Rows(0)(0)))
     End Sub
 
+    ' Produtos ▸ Cotação e Pedidos de Compra: a product below its minimum with no ordered
+    ' quantity recorded yet is listed too, its whole need as the quantity to buy
+    <Fact>
+    Public Sub CotacaoListaProdutoSemEncomendado()
+        Ambiente.Consulta("UPDATE [Estoque] SET [Encomendado] = NULL WHERE [Código Produto] = " & Produto2)
+        Dim sugestoes As New Dictionary(Of String, Decimal)
+        Tela.Respostas("Deseja cancelar a cotação atual") = 0
+        Dim mensagens = Tela.Abre(Of FRM_Cotacao_Preco)(
+            Sub()
+                Dim frm As New FRM_Cotacao_Preco
+                frm.CotacaoSimples = False
+                frm.ShowDialog()
+            End Sub,
+            Sub(t)
+                CType(Tela.Membro(t, "txtGrupo"), Control).Text = Grupo
+                CType(Tela.Membro(t, "Botao_Adicionar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                For i = 0 To grade.DataRowCount - 1
+                    sugestoes(CLng(grade.GetRowCellValue(i, "Código Produto")).ToString()) = CDec(grade.GetRowCellValue(i, "Sugestão"))
+                Next
+                Tela.Clica(t, "btnMenuOperacoesCancelamentoTotal")
+                Tela.Clica(t, "btnFim")
+            End Sub)
+        Assert.True(sugestoes.ContainsKey(Produto2), String.Join(" / ", mensagens))
+        Assert.Equal(6D, sugestoes(Produto2))
+        Assert.Equal(6D, sugestoes(Produto1))
+    End Sub
+
     ' Produtos ▸ Produção: three units of a processed composed product made raise its
     ' stock by three and lower its component's by the two a unit takes, and the entry is listed
     <Fact>
