@@ -268,6 +268,26 @@ Public Class Vendas3Tests
         Assert.Equal(4D, CDec(Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] = " & Produto).Rows(0)(0)))
     End Sub
 
+    ' A unit already out of stock (in maintenance) sent on to cleaning: its status changes
+    ' and the stock, which no longer counted it, stays as it was
+    <Fact>
+    Public Sub IdentificadorForaDoEstoqueNaoBaixaDeNovo()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade], [Quantidade Estoque]) VALUES (" & Produto & ", 'TESTE I28B IDENT', 8, 1, 'F', 'UN', 5); " &
+                          "INSERT INTO [PRODUTO_NUMIDENT] ([ID_IDENT], [Código Produto], [COD_STATUS], [Loja], [COD_IDENT]) VALUES (99281, " & Produto & ", 3, 1, 928101)")
+        Dim mensagens = Tela.Abre(Of FRM_Controle_Comodato)(Sub() FuncoesDados.TelaControleIdentificadores(False, False),
+            Sub(t)
+                CType(Membro(t, "cbBusca"), ComboBox).SelectedIndex = 3
+                CType(Membro(t, "txtBusca"), Control).Text = CStr(Produto)
+                t.GetType().GetMethod("Buscar", Flags).Invoke(t, Nothing)
+                Membro(t, "grdIdentificadores").SetRowCellValue(0, "MARCAR", 1)
+                CType(Membro(t, "cbStatus"), ComboBox).SelectedIndex = 3
+                Tela.Clica(t, "btnMenuOperacoesGrava")
+            End Sub)
+        Assert.Contains("Atualização efetuada com sucesso!", mensagens)
+        Assert.Equal(2, CInt(Ambiente.Consulta("SELECT [COD_STATUS] FROM [PRODUTO_NUMIDENT] WHERE [ID_IDENT] = 99281").Rows(0)(0)))
+        Assert.Equal(5D, CDec(Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] = " & Produto).Rows(0)(0)))
+    End Sub
+
     ' A guest registered at the door on a generated card (card number, name, sex, RG,
     ' saved): the card carries the guest and has passed the door; saving without a name shows its
     ' message
