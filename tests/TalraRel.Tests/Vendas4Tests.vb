@@ -115,6 +115,27 @@ Public Class Vendas4Tests
         Assert.Equal("TESTE CLIENTE", ComCLS.ExpliqueDesconto)
     End Sub
 
+    ' The standard discount given in reais, as the keypad enters it: 10,00 of a 300,00
+    ' sale is 3,33 %, and the discount handed back is still the 10,00 typed
+    <Fact>
+    Public Sub DescontoEmReaisMantemValorDigitado()
+        ComCLS.CodigoDesconto = "X1"
+        Dim aceito As Boolean
+        Dim reais As String = ""
+        Dim mensagens = Tela.Abre(Of FRM_Desconto)(Sub() aceito = FuncoesDados.ValidaTipoDesconto("928", "300,00"),
+            Sub(t)
+                CType(Membro(t, "txtReais"), Control).Text = "10,00"
+                t.GetType().GetMethod("PorcentoDesconto", Flags).Invoke(t, Nothing)
+                reais = CType(Membro(t, "txtReais"), Control).Text
+                CType(Membro(t, "txtMotivo"), Control).Text = "TESTE CLIENTE"
+                t.GetType().GetMethod("sbtOk_Click", Flags).Invoke(t, {Membro(t, "sbtOk"), EventArgs.Empty})
+                Application.DoEvents()
+            End Sub)
+        Assert.Equal("10,00", reais)
+        Assert.True(aceito, String.Join(" / ", mensagens))
+        Assert.Equal(10D, CDec(ComCLS.DescontoNormal))
+    End Sub
+
     ' The counter sale's "−" (cancel the last item) with no row chosen on the list: the
     ' last item leaves the sale, the first stays
     <Fact>
