@@ -962,10 +962,10 @@ Public Class FRM_Exporta_Cadastro_Funcionario
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Código Funcionário", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Tela", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Modulo", False, ""), _
-                                         CBool(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Incluir", False, "")), _
-                                         CBool(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Gravar", False, "")), _
-                                         CBool(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Excluir", False, "")), _
-                                         CBool(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Visualizar", False, "")), _
+                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Incluir", False, "")), _
+                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Gravar", False, "")), _
+                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Excluir", False, "")), _
+                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Visualizar", False, "")), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Operador", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Loja", False, ""))
             Next
