@@ -235,7 +235,7 @@ Public Class FRM_Exporta_Cadastro_Clientes
                 ' With TemWEB, CopiaWS runs once before the loop and covers all stores, not one
                 ' per store.
                 If Config.TemWEB Then
-                    CopiaWS()
+                    If Not CopiaWS() Then Exit Function
                 End If
 
             End If
@@ -713,14 +713,13 @@ Public Class FRM_Exporta_Cadastro_Clientes
         Try
             lblAguarde.Text = "Aguarde, Copiando Clientes - WS..."
             FuncoesDados.FrmEvento()
-            CopiaClientesWS()
-
+            If Not CopiaClientesWS() Then Exit Function
+            CopiaWS = True
 
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
-            ' The "Aguarde" label is hidden after the web copy whether it succeeded or not.
-            lblAguarde.Visible = False
+            lblAguarde.Visible = True
         End Try
     End Function
     Private Function CopiaClientesWS() As Boolean
@@ -817,8 +816,7 @@ Public Class FRM_Exporta_Cadastro_Clientes
             Return True
 
         Catch ex As Exception
-            ' Any failure is shown to the user and the function returns False, so the export loop
-            ' still goes on.
+            ' Any failure is shown to the user and the function returns False, so the export stops.
             MsgBox(ex.Message)
         End Try
     End Function
