@@ -143,7 +143,7 @@ Public Class FRM_Escolhe_Inventario
             If MsgBox("Excluir o inventario (" + GridView5.GetRowCellDisplayText(GridView5.FocusedRowHandle, "Nome Inventario") + ") ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, UsarCLS.paf_nome) = MsgBoxResult.No Then Return False
             ' The delete matches both name and date, so a name repeated on another date is kept.
             ' The date is taken from the grid's display text.
-            If Not (UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "DELETE [Inventario Pendente] WHERE [Nome Inventario] = " & crtTexto(GridView5.GetRowCellDisplayText(GridView5.FocusedRowHandle, "Nome Inventario")) & " AND [Data] = " & crtData(GridView5.GetRowCellDisplayText(GridView5.FocusedRowHandle, "Data")), UsarCLS.TemWEB)) Then Return False
+            If Not (UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "DELETE [Inventario Pendente] WHERE [Loja] = " & crtNumero(UsarCLS.ConfigLoja) & " AND [Nome Inventario] = " & crtTexto(GridView5.GetRowCellDisplayText(GridView5.FocusedRowHandle, "Nome Inventario")) & " AND [Data] = " & crtData(GridView5.GetRowCellDisplayText(GridView5.FocusedRowHandle, "Data")), UsarCLS.TemWEB)) Then Return False
 
             ' If the refill fails, the dialog closes with the choice cleared.
             If Not (ControlePreenche()) Then
