@@ -133,7 +133,7 @@ Partial Public Class FRM_Entrada_Compras
             End Select
             ' "O PROPRIO" means the supplier carries the goods. The supplier's name, CNPJ and
             ' state are copied, and the carrier lookup is skipped.
-            If UsarCLS.ArqXmlLeNode(0, "", 0, "transp", "Nome", "", arqXML) = "O PROPRIO" Then
+            If UsarCLS.ArqXmlLeNode(0, "", 0, "transporta", "xNome", "", arqXML) = "O PROPRIO" Then
                 txtTransportadora.Text = txtFornecedor.Text
                 txtCNPJTransportadora.Text = txtCNPJFornecedor.Text
                 txtEstadoTransportadora.Text = txtEstadoFornecedor.Text
