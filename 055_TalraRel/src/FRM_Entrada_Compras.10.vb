@@ -280,7 +280,8 @@ ProcessaItem:
                                      "Plano de Contas", _
                                      "Plano de Contas2", _
                                      "CFOP", _
-                                     "CST") Then
+                                     "CST", _
+                                     "Produto Composto") Then
 
                         Else
                             Exit Function
