@@ -353,8 +353,10 @@ Partial Public Class FRM_Entrada_Compras
                 ' plus " - NF" and the note number. Re-importing the same note replaces the
                 ' earlier copy.
                 CaminhoArquivoDestino = CaminhoArquivoDestino & "\" & Strings.Left(UsarCLS.ReplaceCaracteresInvalidos(txtFornecedor.Text), 30) & " - NF" & txtNumeroNotaFiscal.Text & ".xml"
-                If System.IO.File.Exists(CaminhoArquivoDestino) Then System.IO.File.Delete(CaminhoArquivoDestino)
-                FileCopy(arquivo, CaminhoArquivoDestino)
+                If Not String.Equals(System.IO.Path.GetFullPath(arquivo), System.IO.Path.GetFullPath(CaminhoArquivoDestino), StringComparison.OrdinalIgnoreCase) Then
+                    If System.IO.File.Exists(CaminhoArquivoDestino) Then System.IO.File.Delete(CaminhoArquivoDestino)
+                    FileCopy(arquivo, CaminhoArquivoDestino)
+                End If
             Else
                 ' A failed fill clears and locks the form, so no partly filled order remains.
                 FrmClear()
