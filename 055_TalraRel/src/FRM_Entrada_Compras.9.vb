@@ -362,6 +362,7 @@ Partial Public Class FRM_Entrada_Compras
                 FrmClear()
                 LimpaGrade()
                 FrmBloqueia()
+                Return False
             End If
             Me.PbAguarde.Visible = False
             Me.Enabled = True
@@ -370,7 +371,7 @@ Partial Public Class FRM_Entrada_Compras
             Me.PwBtCadastros.Visible = True
             Me.PowerButtonFim.Visible = True
 
-            ' True means the import ran to the end, not that the fields were filled.
+            ' True means the fields were filled and the import ran to the end.
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
