@@ -47,7 +47,7 @@ Partial Public Class FRM_Entrada_Compras
                     ItemICMSST = GridView2.GetRowCellValue(x, "Valor ICMS ST")
                 End If
             Else
-                If GridView2.GetRowCellValue(x, "Tributo Compra") = "F" Then
+                If Convert.ToString(GridView2.GetRowCellValue(x, "Tributo Compra")) = "F" Then
                     ItemICMSST = CustoRateiaProduto(Total_Produtos_ICMS_ST, ValorF, GridView2.GetRowCellValue(x, "Valor"))
                 End If
             End If
