@@ -132,7 +132,7 @@ Partial Public Class FRM_Entrada_Compras
             Dim ProdEntLin As Integer = 0
 
             For ProdEntLin = 0 To (GridView2.DataRowCount - 1)
-                If UCase(GridView2.GetRowCellValue(ProdEntLin, "Tributo Compra")) = "T" Then
+                If IsDBNull(GridView2.GetRowCellValue(ProdEntLin, "Tributo Compra")) = False AndAlso UCase(GridView2.GetRowCellValue(ProdEntLin, "Tributo Compra")) = "T" Then
                     VarTotalTributoT = FormataPreco(CStr(C_dblCampo(VarTotalTributoT) + C_dblCampo(GridView2.GetRowCellValue(ProdEntLin, "Valor"))))
                 End If
             Next
@@ -163,7 +163,7 @@ Partial Public Class FRM_Entrada_Compras
             Dim ProdEntLin As Integer = 0
 
             For ProdEntLin = 0 To (GridView2.DataRowCount - 1)
-                If UCase(GridView2.GetRowCellValue(ProdEntLin, "Tributo Compra")) = "F" Then
+                If IsDBNull(GridView2.GetRowCellValue(ProdEntLin, "Tributo Compra")) = False AndAlso UCase(GridView2.GetRowCellValue(ProdEntLin, "Tributo Compra")) = "F" Then
                     VarTotalTributoF = FormataPreco(CStr(C_dblCampo(VarTotalTributoF) + C_dblCampo(GridView2.GetRowCellValue(ProdEntLin, "Valor"))))
                 End If
             Next
