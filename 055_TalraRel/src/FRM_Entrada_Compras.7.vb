@@ -216,7 +216,7 @@ Partial Public Class FRM_Entrada_Compras
                 Exit Function
             End If
 
-            If txtDesconto.Text = "" Then
+            If Trim(txtDesconto.Text) = "" Then
                 MsgBox("Valor de desconto em branco !", 48 + 0, paf_nome)
                 LimpaeFoco(txtDesconto)
                 Exit Function
