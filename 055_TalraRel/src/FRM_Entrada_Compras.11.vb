@@ -95,6 +95,7 @@ Partial Public Class FRM_Entrada_Compras
             ' confirmed or cancelled.
             Filtra_Produto.ShowDialog()
             Filtra_Produto.arzEdicaoProduto = False
+            Filtra_Produto.Dispose()
             Me.GridView2.UpdateCurrentRow()
             CalculaLinha(Me.GridView2.FocusedRowHandle)
             Return True
