@@ -208,6 +208,7 @@ Partial Public Class FRM_Entrada_Compras
 
             'Marca Acrescimo Desconto Por Item
             Me.chkAcrescimoDescontoPorItem.Checked = True
+            Prepara_Campos_NFE = True
 
         Catch ex As Exception
             MsgBox(ex.Message)
