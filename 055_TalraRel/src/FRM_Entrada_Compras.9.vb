@@ -98,6 +98,12 @@ Partial Public Class FRM_Entrada_Compras
             MsgBox(ex.Message)
         Finally
             ConfiguraColunas(False)
+            If link IsNot Nothing Then
+                RemoveHandler link.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
+                Dim ps As PrintingSystem = link.PrintingSystem
+                link.Dispose()
+                If ps IsNot Nothing Then ps.Dispose()
+            End If
         End Try
     End Function
 
