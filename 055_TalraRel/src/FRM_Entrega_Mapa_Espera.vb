@@ -17,9 +17,9 @@ Public Class FRM_Entrega_Mapa_Espera
     Private Sub FRM_Visualiza_Caixas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 
-            ' When loading fails the form closes at once, and RetornoMesaMapa is not set.
+            ' When loading fails the form closes at once, and RetornoMesaMapa is cleared.
             If Not PageLoadFRM() Then
-                Me.Close()
+                CloseFRM()
                 Exit Sub
             End If
 
