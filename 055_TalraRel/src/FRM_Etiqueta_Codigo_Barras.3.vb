@@ -272,6 +272,8 @@ Partial Public Class FRM_Etiqueta_Codigo_Barras
             BuscaProduto = True
 
         Catch ex As Exception
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
 
     End Function
@@ -299,7 +301,7 @@ Partial Public Class FRM_Etiqueta_Codigo_Barras
             ' The name is filled only by a successful lookup, so an empty name means no valid
             ' product is loaded.
             If txtNomeProduto.Text = "" Then
-                MsgBox("Escolha um produto!", MsgBoxStyle.AbortRetryIgnore, UsarCLS.paf_nome)
+                MontaMsgBox("Escolha um produto!", 2, UsarCLS.paf_nome)
                 Exit Function
             End If
 
