@@ -32,33 +32,33 @@ Partial Public Class FRM_Etiqueta_Codigo_Barras
         UsarCLS.RotinaErro = "InserirIntervaloProdutos"
         Try
             If txtCodigoInicial.Text = "" Then
-                MsgBox("Código inicial em branco!", MsgBoxStyle.AbortRetryIgnore, UsarCLS.paf_nome)
+                MsgBox("Código inicial em branco!", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
                 txtCodigoInicial.Focus()
                 Exit Function
             End If
 
             ' A value that converts to 0 is rejected, so a range cannot start at 0.
             If CDblMister(txtCodigoInicial.Text) = 0 Then
-                MsgBox("Código inicial inválido!", MsgBoxStyle.AbortRetryIgnore, UsarCLS.paf_nome)
+                MsgBox("Código inicial inválido!", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
                 txtCodigoInicial.Focus()
                 Exit Function
             End If
 
             If txtCodigoFinal.Text = "" Then
-                MsgBox("Código final em branco!", MsgBoxStyle.AbortRetryIgnore, UsarCLS.paf_nome)
+                MsgBox("Código final em branco!", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
                 txtCodigoFinal.Focus()
                 Exit Function
             End If
 
             If CDblMister(txtCodigoFinal.Text) = 0 Then
-                MsgBox("Código final inválido!", MsgBoxStyle.AbortRetryIgnore, UsarCLS.paf_nome)
+                MsgBox("Código final inválido!", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
                 txtCodigoFinal.Focus()
                 Exit Function
             End If
 
             ' The codes are compared as numbers, not text, so 9 to 10 is accepted.
             If CDblMister(txtCodigoFinal.Text) < CDblMister(txtCodigoInicial.Text) Then
-                MsgBox("Código final não pode ser menor que código inicial!", MsgBoxStyle.AbortRetryIgnore, UsarCLS.paf_nome)
+                MsgBox("Código final não pode ser menor que código inicial!", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
                 txtCodigoFinal.Focus()
                 Exit Function
             End If
