@@ -43,6 +43,7 @@ Public Class EstoqueTests
         Ambiente.Consulta("DELETE FROM [Estoque Cadastro] WHERE [Código Estoque] = " & EstoqueCozinha)
         Ambiente.Consulta("DELETE FROM [Estoque Auxiliar] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
         Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ")")
+        Ambiente.Consulta("DELETE FROM [Inventario Pendente] WHERE [Nome Inventario] = 'TESTE I31 CONTAGEM'")
     End Sub
 
     Private Shared Sub Escreve(ByVal o As Object, ByVal nome As String, ByVal texto As String)
@@ -161,6 +162,27 @@ Public Class EstoqueTests
         Assert.Equal(CInt(contagem.Rows(0)("Código Inventario")), CInt(contagem.Rows(1)("Código Inventario")))
         Dim estoque = Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & ", " & Produto2 & ") AND [Loja] = 1 ORDER BY [Código Produto]")
         Assert.Equal({7D, 3D}, estoque.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade Estoque"))).ToArray())
+    End Sub
+
+    ' Produtos ▸ Inventário ▸ Inventário pendente: deleting this store's pending count leaves the
+    ' pending count of the same name and date that another store keeps
+    <Fact>
+    Public Sub InventarioPendenteExcluidoSoNaLoja()
+        For Each loja In {"1", "2"}
+            Ambiente.Consulta("INSERT INTO [Inventario Pendente] ([Código Produto], [Nome Produto], [Loja], [Nome Inventario], [Data], [Operador]) VALUES (" & Produto1 & ", 'TESTE I31 PRODUTO 1', " & loja & ", 'TESTE I31 CONTAGEM', '" & Today.ToString("yyyy-MM-dd") & "', 'TESTE')")
+        Next
+        Dim mensagens = Tela.Abre(Of FRM_Escolhe_Inventario)(
+            Sub() FuncoesDados.TelaEscolheInventario("InventarioPendente", Nothing),
+            Sub(t)
+                Dim grade = CType(Tela.Membro(t, "GridView5"), DevExpress.XtraGrid.Views.Grid.GridView)
+                For i = 0 To grade.DataRowCount - 1
+                    If CStr(grade.GetRowCellValue(i, "Nome Inventario")) = "TESTE I31 CONTAGEM" Then grade.FocusedRowHandle = i
+                Next
+                Tela.Clica(t, "btnMenuExcluir")
+            End Sub)
+        Assert.Equal({"Excluir o inventario (TESTE I31 CONTAGEM) ?", "Inventario excluído com sucesso !"}, mensagens.ToArray())
+        Dim lojas = Ambiente.Consulta("SELECT [Loja] FROM [Inventario Pendente] WHERE [Nome Inventario] = 'TESTE I31 CONTAGEM'")
+        Assert.Equal({2}, lojas.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("Loja"))).ToArray())
     End Sub
 
     ''' <summary>Types a product code and presses Enter, as the stock screens look it up.</summary>
