@@ -228,9 +228,9 @@ Public Class FRM_Exporta_Cadastro_Funcionario
                         Call FrmEvento()
                         If UsarCLS.TemWEB = True Then
                             ' With TemWEB, this store's local SQL rows are replaced from the web
-                            ' service before the Access file is built from them. CopiaWS failures
-                            ' do not stop the export.
-                            CopiaWS(UsarCLS.crtNumero(GridView5.GetRowCellDisplayText(ItensI, "Código Loja")))
+                            ' service before the Access file is built from them. A failed CopiaWS
+                            ' stops the export.
+                            If Not CopiaWS(UsarCLS.crtNumero(GridView5.GetRowCellDisplayText(ItensI, "Código Loja"))) Then Exit Function
                         End If
 
                         Arquivo = "LJ" & UsarCLS.Formata_Numero_Fixo(GridView5.GetRowCellDisplayText(ItensI, "Código Loja"), 4, 0) & "Funcionarios"
@@ -565,22 +565,23 @@ Public Class FRM_Exporta_Cadastro_Funcionario
 
     ''' <summary>
     ''' Refreshes this store's employees and access rights in the local SQL database from the web
-    ''' service. Errors are only shown, so the export goes on with whatever the tables then hold.
+    ''' service. Returns False when the employee refresh fails, and the export then stops.
     ''' </summary>
     Private Function CopiaWS(ByVal Loja) As Boolean
         Try
             PbAguarde.Text = "Aguarde, Copiando Funcionários Loja (" & Loja & ") - WS..."
             Call FrmEvento()
-            Call CopiaFuncionariosWS(Loja)
+            If Not CopiaFuncionariosWS(Loja) Then Exit Function
 
             PbAguarde.Text = "Aguarde, Copiando Acessos Loja (" & Loja & ") - WS..."
             Call FrmEvento()
             Call CopiaFuncionariosAcessosWS(Loja)
 
+            CopiaWS = True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OKOnly, Nothing)
         Finally
-            PbAguarde.Visible = False
+            PbAguarde.Visible = True
         End Try
     End Function
 
