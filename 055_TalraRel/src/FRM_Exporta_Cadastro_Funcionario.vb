@@ -603,8 +603,6 @@ Public Class FRM_Exporta_Cadastro_Funcionario
 
             ds = UsarCLS.RetornaDataSet("", "Select * From Funcionários Where Loja=" & crtNumero(Loja) & " ORDER BY [Código Funcionário]", True)
             For IFCount = 0 To ds.Tables(0).Rows.Count - 1
-                ' If C_dsNullCampo returns its "" default for a null field, CBool and CInt below
-                ' throw. The Catch then shows the message, and rows already inserted stay.
                 UsarCLS.FuncionarioInsert(UsarCLS.ConexaoDados, False,
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Código Funcionário", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Nome Funcionário", False, ""),
@@ -623,19 +621,19 @@ Public Class FRM_Exporta_Cadastro_Funcionario
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Data Nascimento", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Data Admissão", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Data Demissão", False, ""),
-                                            CBool(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Habilitado", False, "")),
+                                            TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Habilitado", False, "")),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Observação", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Senha", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Comissão", False, ""),
-                                            CBool(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Tablita", False, "")),
+                                            TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Tablita", False, "")),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Mão Touch Screen", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "DDD", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Loja", False, ""),
-                                            CBool(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Perfil", False, "")),
+                                            TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Perfil", False, "")),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Membro de Perfil", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Repique", False, ""),
-                                            CInt(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "IBGE Cidade", False, "")),
-                                            CInt(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "IBGE Estado", False, "")),
+                                            TextoParaInteiro(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "IBGE Cidade", False, "")),
+                                            TextoParaInteiro(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "IBGE Estado", False, "")),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Numero", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Complemento", False, "")
                                              )
@@ -645,6 +643,18 @@ Public Class FRM_Exporta_Cadastro_Funcionario
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OKOnly, Nothing)
         End Try
+    End Function
+
+    Private Function TextoParaBooleano(ByVal Valor As Object) As Boolean
+        Dim Texto As String = CStr(Valor)
+        If String.IsNullOrEmpty(Texto) Then Return False
+        Return CBool(Texto)
+    End Function
+
+    Private Function TextoParaInteiro(ByVal Valor As Object) As Integer
+        Dim Texto As String = CStr(Valor)
+        If String.IsNullOrEmpty(Texto) Then Return 0
+        Return CInt(Texto)
     End Function
 
     Private Function CopiaFuncionariosAcessosWS(ByVal Loja As String) As Boolean
@@ -667,10 +677,10 @@ Public Class FRM_Exporta_Cadastro_Funcionario
                         C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Código Funcionário", False, ""),
                         C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Tela", False, ""),
                         C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Modulo", False, ""),
-                        CBool(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Incluir", False, "")),
-                        CBool(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Gravar", False, "")),
-                        CBool(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Excluir", False, "")),
-                        CBool(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Visualizar", False, "")),
+                        TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Incluir", False, "")),
+                        TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Gravar", False, "")),
+                        TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Excluir", False, "")),
+                        TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Visualizar", False, "")),
                         C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Operador", False, ""),
                         C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Loja", False, "")
                 )
