@@ -335,6 +335,8 @@ Public Class FRM_Exporta_Cadastro_Clientes
             ExportarCliente = True
 
         Catch ex As Exception
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         Finally
             ' Runs on every exit, including the Exit Function paths inside the loop, so the
             ' overlay, bar and cursor are always reset.
