@@ -234,7 +234,7 @@ Public Class FRM_Exporta_Cadastro_Clientes
             ' TemWEB is set.
             If ContadorMarcados > 0 Then
                 If UsarCLS.TemWEB = True Then
-                    CopiaWS()
+                    If Not CopiaWS() Then Exit Function
                 End If
             End If
 
@@ -500,13 +500,13 @@ Public Class FRM_Exporta_Cadastro_Clientes
             PbAguarde.Text = "Aguarde, Copiando Clientes - WS..."
             FrmEvento()
 
-            CopiaClientesWS()
+            If Not CopiaClientesWS() Then Exit Function
+            CopiaWS = True
 
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
-            ' The overlay is hidden when the refresh ends, whether or not it failed.
-            PbAguarde.Visible = False
+            PbAguarde.Visible = True
         End Try
 
     End Function
