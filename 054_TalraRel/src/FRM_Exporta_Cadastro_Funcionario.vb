@@ -575,6 +575,9 @@ Public Class FRM_Exporta_Cadastro_Funcionario
 
     Private Function CopiaAcessoMDB(ByVal Arquivo As String, ByVal Loja As String) As Boolean
         CopiaAcessoMDB = False
+        Dim ConexaoDD As SqlClient.SqlConnection = Nothing
+        Dim LeSqlSRV As SqlClient.SqlDataReader = Nothing
+        Dim OleConnection As OleDbConnection = Nothing
         Try
             '------------------ 
             'INDICADOR DE PROGRESSO 
@@ -590,7 +593,7 @@ Public Class FRM_Exporta_Cadastro_Funcionario
             'CONFIGSERVER
             Dim StrCampos As String = ComCLS.PreparaCamposInsert(ClassesMisterChefNet.Configuracoes.Config.ConexaoMDB, "Funcionários Acesso", False, False)
             'CONFIGSERVER
-            Dim ConexaoDD As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
+            ConexaoDD = New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
 
             'CONFIGSERVER
             ConexaoDD.Open()
@@ -600,11 +603,9 @@ Public Class FRM_Exporta_Cadastro_Funcionario
             '----------------------------
             '--- MONTA O COMANDO PARA LER O SERVIDOR ---
             Dim CmdSqlSRV As New SqlClient.SqlCommand("SELECT " & StrCampos & " FROM [Funcionários Acesso] WHERE Loja = " & Loja, ConexaoDD)
-            Dim LeSqlSRV As SqlClient.SqlDataReader
             LeSqlSRV = CmdSqlSRV.ExecuteReader()
 
 
-            Dim OleConnection As OleDbConnection
             Dim OleCommand As OleDbCommand
             Dim sqlInsert As String
             OleConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ClassesMisterChefNet.Configuracoes.Config.PathMisterChefCadastrosCompartilhados & Arquivo & ";Persist Security Info=False")
@@ -702,6 +703,12 @@ Public Class FRM_Exporta_Cadastro_Funcionario
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         Finally
+            Try
+                If LeSqlSRV IsNot Nothing Then LeSqlSRV.Close()
+                If OleConnection IsNot Nothing Then OleConnection.Close()
+                If ConexaoDD IsNot Nothing Then ConexaoDD.Close()
+            Catch exFecha As Exception
+            End Try
             PbControl3.Position = 0
             System.Windows.Forms.Application.DoEvents()
         End Try
@@ -709,6 +716,9 @@ Public Class FRM_Exporta_Cadastro_Funcionario
 
     Private Function CopiaLojaUsuarioMDB(ByVal Arquivo As String, ByVal Loja As String) As Boolean
         CopiaLojaUsuarioMDB = False
+        Dim ConexaoDD As SqlClient.SqlConnection = Nothing
+        Dim LeSqlSRV As SqlClient.SqlDataReader = Nothing
+        Dim OleConnection As OleDbConnection = Nothing
         Try
             '------------------ 
             'INDICADOR DE PROGRESSO 
@@ -724,7 +734,7 @@ Public Class FRM_Exporta_Cadastro_Funcionario
             'CONFIGSERVER
             Dim StrCampos As String = "[loja], [usuario]"
             'CONFIGSERVER
-            Dim ConexaoDD As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
+            ConexaoDD = New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
 
             'CONFIGSERVER
             ConexaoDD.Open()
@@ -734,11 +744,9 @@ Public Class FRM_Exporta_Cadastro_Funcionario
             '----------------------------
             '--- MONTA O COMANDO PARA LER O SERVIDOR ---
             Dim CmdSqlSRV As New SqlClient.SqlCommand("SELECT " & StrCampos & " FROM [loja_usuario] WHERE Loja = " & Loja, ConexaoDD)
-            Dim LeSqlSRV As SqlClient.SqlDataReader
             LeSqlSRV = CmdSqlSRV.ExecuteReader()
 
 
-            Dim OleConnection As OleDbConnection
             Dim OleCommand As OleDbCommand
             Dim sqlInsert As String
             OleConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ClassesMisterChefNet.Configuracoes.Config.PathMisterChefCadastrosCompartilhados & Arquivo & ";Persist Security Info=False")
@@ -834,6 +842,12 @@ Public Class FRM_Exporta_Cadastro_Funcionario
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         Finally
+            Try
+                If LeSqlSRV IsNot Nothing Then LeSqlSRV.Close()
+                If OleConnection IsNot Nothing Then OleConnection.Close()
+                If ConexaoDD IsNot Nothing Then ConexaoDD.Close()
+            Catch exFecha As Exception
+            End Try
             PbControl3.Position = 0
             System.Windows.Forms.Application.DoEvents()
         End Try
