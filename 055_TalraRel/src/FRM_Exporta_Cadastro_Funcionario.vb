@@ -400,6 +400,8 @@ Public Class FRM_Exporta_Cadastro_Funcionario
     ''' </summary>
     Private Function CopiaFuncionarioMDB(ByVal Arquivo As String, ByVal Loja As String) As Boolean
         CopiaFuncionarioMDB = False
+        Dim objConDADOS As SqlClient.SqlConnection = Nothing
+        Dim objConMDB As SqlClient.SqlConnection = Nothing
         Try
             PbControl3.Position = 0
             PbAguarde.Text = "Copiando Funcionários Loja " & CStr(CDbl(Loja))
@@ -407,10 +409,8 @@ Public Class FRM_Exporta_Cadastro_Funcionario
 
             Dim InsertFiltro As String
             Dim InsertSql As String
-            Dim objConDADOS As SqlClient.SqlConnection
             Dim objCmdSelectDADOS As SqlClient.SqlCommand
             Dim objDadosDADOS As SqlClient.SqlDataReader
-            Dim objConMDB As SqlClient.SqlConnection
             Dim ds2 As DataSet
             Dim RegCount As Integer
             Dim RegTotal As Integer
@@ -477,6 +477,8 @@ Public Class FRM_Exporta_Cadastro_Funcionario
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
         Finally
+            If objConDADOS IsNot Nothing Then objConDADOS.Close()
+            If objConMDB IsNot Nothing Then objConMDB.Close()
             PbControl3.Position = 0
             Windows.Forms.Application.DoEvents()
         End Try
@@ -487,6 +489,8 @@ Public Class FRM_Exporta_Cadastro_Funcionario
     ''' </summary>
     Private Function CopiaAcessoMDB(ByVal Arquivo As String, ByVal Loja As String) As Boolean
         CopiaAcessoMDB = False
+        Dim objConDADOS As SqlClient.SqlConnection = Nothing
+        Dim objConMDB As SqlClient.SqlConnection = Nothing
         Try
             PbControl3.Position = 0
             PbAguarde.Text = "Copiando Acessos Loja " & CStr(CDbl(Loja))
@@ -494,10 +498,8 @@ Public Class FRM_Exporta_Cadastro_Funcionario
 
             Dim InsertFiltro As String
             Dim InsertSql As String
-            Dim objConDADOS As SqlClient.SqlConnection
             Dim objCmdSelectDADOS As SqlClient.SqlCommand
             Dim objDadosDADOS As SqlClient.SqlDataReader
-            Dim objConMDB As SqlClient.SqlConnection
             Dim ds2 As DataSet
             Dim RegCount As Integer
             Dim RegTotal As Integer
@@ -558,6 +560,8 @@ Public Class FRM_Exporta_Cadastro_Funcionario
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
         Finally
+            If objConDADOS IsNot Nothing Then objConDADOS.Close()
+            If objConMDB IsNot Nothing Then objConMDB.Close()
             PbControl3.Position = 0
             Windows.Forms.Application.DoEvents()
         End Try
