@@ -385,6 +385,8 @@ Public Class FRM_Exporta_Cadastro_Clientes
 
     Private Function CopiaClienteMDB(ByVal Arquivo As String, ByVal Loja As String) As Boolean
         CopiaClienteMDB = False
+        Dim cn As SqlClient.SqlConnection = Nothing
+        Dim cn2 As SqlClient.SqlConnection = Nothing
         Try
             Dim contador As Integer
             Dim Total As Integer
@@ -402,7 +404,7 @@ Public Class FRM_Exporta_Cadastro_Clientes
             ' is used on both sides of every INSERT ... SELECT.
             linha = UsarCLS.PreparaCamposInsert(UsarCLS.ConexaoMDB, "Clientes")
 
-            Dim cn As New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
+            cn = New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
             Dim strsql As String
             cn.Open()
             ' With Config_Geral_CIB only the chosen store's customers are sent, and the checkbox
@@ -421,7 +423,7 @@ Public Class FRM_Exporta_Cadastro_Clientes
             Dim dtrAutomatic As SqlClient.SqlDataReader
             dtrAutomatic = sqlCommand1.ExecuteReader()
 
-            Dim cn2 As New SqlClient.SqlConnection(UsarCLS.ConexaoMDB)
+            cn2 = New SqlClient.SqlConnection(UsarCLS.ConexaoMDB)
             cn2.Open()
 
             Dim ds As DataSet
@@ -488,6 +490,8 @@ Public Class FRM_Exporta_Cadastro_Clientes
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
         Finally
+            If cn IsNot Nothing Then cn.Close()
+            If cn2 IsNot Nothing Then cn2.Close()
             PbControl3.Position = 0
             Application.DoEvents()
         End Try
