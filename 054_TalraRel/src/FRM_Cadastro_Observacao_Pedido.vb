@@ -1290,7 +1290,7 @@ Public Class FRM_Cadastro_Observacao_Pedido
                 End While
 
                 rs.Close()
-            cnn.Close()
+                cnn.Close()
             End Using
 
             If ModoCarregamentoGrade2() = False Then

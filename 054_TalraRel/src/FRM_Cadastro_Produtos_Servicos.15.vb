@@ -34,113 +34,113 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Cursor = Cursors.WaitCursor
 
             Using conecta As New SqlConnection(ConexaoDados)
-            ' Only products shown on the menu, with a sector, from the current store are exported.
-            ' A NULL sector also fails setor<>'', so those rows are excluded too. Ordering by code
-            ' keeps the file lines ascending.
-            Dim comando As New SqlCommand("Select * from Estoque Where [Não Exibir no Cardápio]=0 and setor<>'' and loja=@loja order by [código produto]", conecta)
-            comando.Parameters.AddWithValue("@loja", ConfigLoja)
+                ' Only products shown on the menu, with a sector, from the current store are exported.
+                ' A NULL sector also fails setor<>'', so those rows are excluded too. Ordering by code
+                ' keeps the file lines ascending.
+                Dim comando As New SqlCommand("Select * from Estoque Where [Não Exibir no Cardápio]=0 and setor<>'' and loja=@loja order by [código produto]", conecta)
+                comando.Parameters.AddWithValue("@loja", ConfigLoja)
 
 
-            conecta.Open()
-            Dim reader As SqlDataReader = comando.ExecuteReader()
-            Dim cabecalho, dsc_produto, dsc_unidade As String
-            Dim cod_produto, validade1, fator_conversao As String
-            dsc_unidade = ""
-            cod_produto = ""
-            dsc_produto = ""
-            fator_conversao = ""
-            validade1 = ""
-            Dim cod_referencia, dsc_setor As String
-            cod_referencia = ""
-            dsc_setor = ""
-            Dim preco As String
-            preco = ""
-            Dim codigoeansemx As Long
-            cabecalho = ""
+                conecta.Open()
+                Dim reader As SqlDataReader = comando.ExecuteReader()
+                Dim cabecalho, dsc_produto, dsc_unidade As String
+                Dim cod_produto, validade1, fator_conversao As String
+                dsc_unidade = ""
+                cod_produto = ""
+                dsc_produto = ""
+                fator_conversao = ""
+                validade1 = ""
+                Dim cod_referencia, dsc_setor As String
+                cod_referencia = ""
+                dsc_setor = ""
+                Dim preco As String
+                preco = ""
+                Dim codigoeansemx As Long
+                cabecalho = ""
 
-            ' The fields are declared outside the loop and reset at the start of each row, so a
-            ' null column leaves a blank or zero value.
-            While reader.Read
+                ' The fields are declared outside the loop and reset at the start of each row, so a
+                ' null column leaves a blank or zero value.
+                While reader.Read
 
-                If Not IsDBNull(reader("Código Produto")) Then
-                    dsc_produto = Formata_Texto_Fixo("", 25, 1)
-                    dsc_setor = Formata_Texto_Fixo("", 25, 1)
-                    cod_referencia = Formata_Texto_Fixo("", 50, 1)
-                    validade1 = Formata_Texto_Fixo("", 5, 1)
-                    fator_conversao = Formata_Numero_Fixo(0, 3, 0)
-                    preco = CDbl(0).ToString("0000.00")
-                    If Not IsDBNull(reader("Nome Produto")) Then
-                        ' Mid cuts the name to 25 characters before it is given its fixed width.
-                        dsc_produto = Formata_Texto_Fixo(Mid(reader("Nome Produto"), 1, 25), 25, 1)
-                    End If
-                    If Not IsDBNull(reader("Setor")) Then
-                        dsc_setor = Formata_Texto_Fixo(Mid(reader("Setor"), 1, 25), 25, 1)
-                    End If
-                    If Not IsDBNull(reader("Código Referência")) Then
-                        cod_referencia = Formata_Texto_Fixo(Mid(reader("Código Referência"), 1, 50), 50, 1)
-                    End If
+                    If Not IsDBNull(reader("Código Produto")) Then
+                        dsc_produto = Formata_Texto_Fixo("", 25, 1)
+                        dsc_setor = Formata_Texto_Fixo("", 25, 1)
+                        cod_referencia = Formata_Texto_Fixo("", 50, 1)
+                        validade1 = Formata_Texto_Fixo("", 5, 1)
+                        fator_conversao = Formata_Numero_Fixo(0, 3, 0)
+                        preco = CDbl(0).ToString("0000.00")
+                        If Not IsDBNull(reader("Nome Produto")) Then
+                            ' Mid cuts the name to 25 characters before it is given its fixed width.
+                            dsc_produto = Formata_Texto_Fixo(Mid(reader("Nome Produto"), 1, 25), 25, 1)
+                        End If
+                        If Not IsDBNull(reader("Setor")) Then
+                            dsc_setor = Formata_Texto_Fixo(Mid(reader("Setor"), 1, 25), 25, 1)
+                        End If
+                        If Not IsDBNull(reader("Código Referência")) Then
+                            cod_referencia = Formata_Texto_Fixo(Mid(reader("Código Referência"), 1, 50), 50, 1)
+                        End If
 
-                    If Not IsDBNull(reader("Validade2")) Then
-                        validade1 = Formata_Texto_Fixo(Mid(reader("Validade2"), 1, 5), 5, 1)
-                    End If
+                        If Not IsDBNull(reader("Validade2")) Then
+                            validade1 = Formata_Texto_Fixo(Mid(reader("Validade2"), 1, 5), 5, 1)
+                        End If
 
-                    If Not IsDBNull(reader("Unidade")) Then
-                        ' Units starting with U or P, and anything other than exactly "KG"
-                        ' (including null), are sent as "1". Only "KG" is sent as "0".
-                        If Mid(reader("Unidade").ToString.Trim, 1, 1) = "U" Or Mid(reader("Unidade").ToString.Trim, 1, 1) = "P" Then
-                            dsc_unidade = "1"
-                        ElseIf reader("Unidade").ToString.Trim = "KG" Then
-                            dsc_unidade = "0"
+                        If Not IsDBNull(reader("Unidade")) Then
+                            ' Units starting with U or P, and anything other than exactly "KG"
+                            ' (including null), are sent as "1". Only "KG" is sent as "0".
+                            If Mid(reader("Unidade").ToString.Trim, 1, 1) = "U" Or Mid(reader("Unidade").ToString.Trim, 1, 1) = "P" Then
+                                dsc_unidade = "1"
+                            ElseIf reader("Unidade").ToString.Trim = "KG" Then
+                                dsc_unidade = "0"
+                            Else
+                                dsc_unidade = "1"
+                            End If
                         Else
                             dsc_unidade = "1"
                         End If
-                    Else
-                        dsc_unidade = "1"
+
+                        If Not IsDBNull(reader("Validade1")) Then
+                            fator_conversao = Formata_Numero_Fixo(reader("Validade1"), 3, 0)
+                        End If
+
+                        If Not IsDBNull(reader("Código Produto")) Then
+                            cod_produto = Formata_Numero_Fixo(reader("Código Produto"), 6, 0)
+                        End If
+
+                        If Not IsDBNull(reader("Preço Venda")) Then
+                            ' Under a comma-decimal culture, 12.5 formats as "0012,50", and the
+                            ' Replace below turns that into "001250" (six digits). Prices of 10000 or
+                            ' more produce extra digits and widen the record.
+                            preco = CDbl(reader("Preço Venda")).ToString("0000.00")
+                        End If
+
+                        ' Codes longer than six digits do not fit the six-position code field, so
+                        ' those products are left out of the file.
+                        codigoeansemx = Convert.ToInt64(c_double(reader("Código Produto")))
+                        If Len(CStr(codigoeansemx).Trim) <= 6 Then
+
+                            ' Layout: constant "0102", unit flag, 6-digit code, price, 3-digit
+                            ' Validade1, 25-char name, 25 blanks, 50-char reference, then four
+                            ' 50-blank fields.
+                            cabecalho = cabecalho & "0102" & dsc_unidade & cod_produto & Replace(preco, ",", "") & fator_conversao & dsc_produto & Space(25) & cod_referencia & Space(50) & Space(50) & Space(50) & Space(50) & ComCLS.PulaLinhaImpressao
+
+
+                        End If
+
                     End If
 
-                    If Not IsDBNull(reader("Validade1")) Then
-                        fator_conversao = Formata_Numero_Fixo(reader("Validade1"), 3, 0)
-                    End If
+                End While
+                conecta.Close()
+                ' The cursor is restored before the result dialogs. Finally restores it again if an
+                ' exception occurs earlier.
+                Cursor = Cursors.Default
 
-                    If Not IsDBNull(reader("Código Produto")) Then
-                        cod_produto = Formata_Numero_Fixo(reader("Código Produto"), 6, 0)
-                    End If
-
-                    If Not IsDBNull(reader("Preço Venda")) Then
-                        ' Under a comma-decimal culture, 12.5 formats as "0012,50", and the
-                        ' Replace below turns that into "001250" (six digits). Prices of 10000 or
-                        ' more produce extra digits and widen the record.
-                        preco = CDbl(reader("Preço Venda")).ToString("0000.00")
-                    End If
-
-                    ' Codes longer than six digits do not fit the six-position code field, so
-                    ' those products are left out of the file.
-                    codigoeansemx = Convert.ToInt64(c_double(reader("Código Produto")))
-                    If Len(CStr(codigoeansemx).Trim) <= 6 Then
-
-                        ' Layout: constant "0102", unit flag, 6-digit code, price, 3-digit
-                        ' Validade1, 25-char name, 25 blanks, 50-char reference, then four
-                        ' 50-blank fields.
-                        cabecalho = cabecalho & "0102" & dsc_unidade & cod_produto & Replace(preco, ",", "") & fator_conversao & dsc_produto & Space(25) & cod_referencia & Space(50) & Space(50) & Space(50) & Space(50) & ComCLS.PulaLinhaImpressao
-
-
-                    End If
-
+                ' The whole file is built in memory and written once, so an exception during the query
+                ' leaves no partial file.
+                If Not Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\TXITENS.TXT", cabecalho) = True Then
+                    MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\TXITENS.TXT", MsgBoxStyle.Critical, paf_nome)
+                Else
+                    MsgBox("Arquivo C:\MS\MISTERCHEFNET\TXITENS.TXT gravado com sucesso.", MsgBoxStyle.Information, paf_nome)
                 End If
-
-            End While
-            conecta.Close()
-            ' The cursor is restored before the result dialogs. Finally restores it again if an
-            ' exception occurs earlier.
-            Cursor = Cursors.Default
-
-            ' The whole file is built in memory and written once, so an exception during the query
-            ' leaves no partial file.
-            If Not Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\TXITENS.TXT", cabecalho) = True Then
-                MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\TXITENS.TXT", MsgBoxStyle.Critical, paf_nome)
-            Else
-                MsgBox("Arquivo C:\MS\MISTERCHEFNET\TXITENS.TXT gravado com sucesso.", MsgBoxStyle.Information, paf_nome)
-            End If
             End Using
 
         Catch ex As Exception
@@ -166,111 +166,111 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Cursor = Cursors.WaitCursor
 
             Using conecta As New SqlConnection(ConexaoDados)
-            Dim comando As New SqlCommand("Select * from Estoque Where [Não Exibir no Cardápio]=0 and setor<>'' and loja=@loja order by [código produto]", conecta)
-            comando.Parameters.AddWithValue("@loja", ConfigLoja)
+                Dim comando As New SqlCommand("Select * from Estoque Where [Não Exibir no Cardápio]=0 and setor<>'' and loja=@loja order by [código produto]", conecta)
+                comando.Parameters.AddWithValue("@loja", ConfigLoja)
 
 
-            conecta.Open()
-            Dim reader As SqlDataReader = comando.ExecuteReader()
-            Dim cabecalho, dsc_produto, dsc_unidade As String
-            Dim cod_produto, validade1, fator_conversao As String
-            dsc_unidade = ""
-            cod_produto = ""
-            dsc_produto = ""
-            fator_conversao = ""
-            validade1 = ""
-            Dim cod_referencia, dsc_setor As String
-            cod_referencia = ""
-            dsc_setor = ""
-            Dim preco As String
-            preco = ""
-            Dim codigoeansemx As Long
-            cabecalho = ""
-            Dim cabecalho2 As String = ""
+                conecta.Open()
+                Dim reader As SqlDataReader = comando.ExecuteReader()
+                Dim cabecalho, dsc_produto, dsc_unidade As String
+                Dim cod_produto, validade1, fator_conversao As String
+                dsc_unidade = ""
+                cod_produto = ""
+                dsc_produto = ""
+                fator_conversao = ""
+                validade1 = ""
+                Dim cod_referencia, dsc_setor As String
+                cod_referencia = ""
+                dsc_setor = ""
+                Dim preco As String
+                preco = ""
+                Dim codigoeansemx As Long
+                cabecalho = ""
+                Dim cabecalho2 As String = ""
 
-            While reader.Read
-
-                If Not IsDBNull(reader("Código Produto")) Then
-                    dsc_produto = Formata_Texto_Fixo("", 22, 1)
-                    dsc_setor = Formata_Texto_Fixo("", 12, 1)
-                    cod_referencia = Formata_Texto_Fixo("", 50, 1)
-                    validade1 = Formata_Texto_Fixo("", 5, 1)
-                    fator_conversao = Formata_Numero_Fixo(0, 3, 0)
-                    preco = CDbl(0).ToString("00000.00")
-                    If Not IsDBNull(reader("Nome Produto")) Then
-                        dsc_produto = Formata_Texto_Fixo(Mid(reader("Nome Produto"), 1, 22), 22, 1)
-                    End If
-                    If Not IsDBNull(reader("Setor")) Then
-                        dsc_setor = Formata_Texto_Fixo(Mid(reader("Setor"), 1, 12), 12, 1)
-                    End If
-                    If Not IsDBNull(reader("Código Referência")) Then
-                        cod_referencia = Formata_Texto_Fixo(Mid(reader("Código Referência"), 1, 50), 50, 1)
-                    End If
-
-                    If Not IsDBNull(reader("Validade2")) Then
-                        validade1 = Formata_Texto_Fixo(Mid(reader("Validade2"), 1, 5), 5, 1)
-                    End If
-
-                    If Not IsDBNull(reader("Unidade")) Then
-                        ' Unlike the Toledo export, the unit is not trimmed here, so "KG " with
-                        ' trailing spaces falls to "U".
-                        If Mid(reader("Unidade"), 1, 1) = "U" Or Mid(reader("Unidade"), 1, 1) = "P" Then
-                            dsc_unidade = "U"  'unidade loja usa U para unidades; P para quilos
-                        ElseIf reader("Unidade") = "KG" Then
-                            dsc_unidade = "P" 'KG
-                        Else
-                            dsc_unidade = "U" 'UN
-                        End If
-                    Else
-                        dsc_unidade = "U"
-                    End If
-
-                    If Not IsDBNull(reader("Validade1")) Then
-                        fator_conversao = Formata_Numero_Fixo(reader("Validade1"), 3, 0)
-                    End If
+                While reader.Read
 
                     If Not IsDBNull(reader("Código Produto")) Then
-                        cod_produto = Formata_Numero_Fixo(reader("Código Produto"), 6, 0)
+                        dsc_produto = Formata_Texto_Fixo("", 22, 1)
+                        dsc_setor = Formata_Texto_Fixo("", 12, 1)
+                        cod_referencia = Formata_Texto_Fixo("", 50, 1)
+                        validade1 = Formata_Texto_Fixo("", 5, 1)
+                        fator_conversao = Formata_Numero_Fixo(0, 3, 0)
+                        preco = CDbl(0).ToString("00000.00")
+                        If Not IsDBNull(reader("Nome Produto")) Then
+                            dsc_produto = Formata_Texto_Fixo(Mid(reader("Nome Produto"), 1, 22), 22, 1)
+                        End If
+                        If Not IsDBNull(reader("Setor")) Then
+                            dsc_setor = Formata_Texto_Fixo(Mid(reader("Setor"), 1, 12), 12, 1)
+                        End If
+                        If Not IsDBNull(reader("Código Referência")) Then
+                            cod_referencia = Formata_Texto_Fixo(Mid(reader("Código Referência"), 1, 50), 50, 1)
+                        End If
+
+                        If Not IsDBNull(reader("Validade2")) Then
+                            validade1 = Formata_Texto_Fixo(Mid(reader("Validade2"), 1, 5), 5, 1)
+                        End If
+
+                        If Not IsDBNull(reader("Unidade")) Then
+                            ' Unlike the Toledo export, the unit is not trimmed here, so "KG " with
+                            ' trailing spaces falls to "U".
+                            If Mid(reader("Unidade"), 1, 1) = "U" Or Mid(reader("Unidade"), 1, 1) = "P" Then
+                                dsc_unidade = "U"  'unidade loja usa U para unidades; P para quilos
+                            ElseIf reader("Unidade") = "KG" Then
+                                dsc_unidade = "P" 'KG
+                            Else
+                                dsc_unidade = "U" 'UN
+                            End If
+                        Else
+                            dsc_unidade = "U"
+                        End If
+
+                        If Not IsDBNull(reader("Validade1")) Then
+                            fator_conversao = Formata_Numero_Fixo(reader("Validade1"), 3, 0)
+                        End If
+
+                        If Not IsDBNull(reader("Código Produto")) Then
+                            cod_produto = Formata_Numero_Fixo(reader("Código Produto"), 6, 0)
+                        End If
+
+                        If Not IsDBNull(reader("Preço Venda")) Then
+                            ' Here the format gives seven digits after the comma is removed: 12.5
+                            ' becomes "0001250".
+                            preco = CDbl(reader("Preço Venda")).ToString("00000.00")
+                        End If
+
+                        codigoeansemx = Convert.ToInt64(c_double(reader("Código Produto")))
+
+                        If Len(CStr(codigoeansemx).Trim) <= 6 Then
+
+                            ' Record: 6-digit code, U/P flag, 22-char name, price, 3-digit Validade1.
+                            cabecalho = cabecalho & cod_produto & dsc_unidade & dsc_produto & Replace(preco, ",", "") & fator_conversao & ComCLS.PulaLinhaImpressao
+                            ' The sector file pairs a 12-char sector with the 6-digit code and a
+                            ' constant "0000".
+                            cabecalho2 = cabecalho2 & dsc_setor & cod_produto & "0000" & ComCLS.PulaLinhaImpressao
+
+                        End If
                     End If
 
-                    If Not IsDBNull(reader("Preço Venda")) Then
-                        ' Here the format gives seven digits after the comma is removed: 12.5
-                        ' becomes "0001250".
-                        preco = CDbl(reader("Preço Venda")).ToString("00000.00")
-                    End If
+                End While
+                conecta.Close()
+                Cursor = Cursors.Default
 
-                    codigoeansemx = Convert.ToInt64(c_double(reader("Código Produto")))
 
-                    If Len(CStr(codigoeansemx).Trim) <= 6 Then
-
-                        ' Record: 6-digit code, U/P flag, 22-char name, price, 3-digit Validade1.
-                        cabecalho = cabecalho & cod_produto & dsc_unidade & dsc_produto & Replace(preco, ",", "") & fator_conversao & ComCLS.PulaLinhaImpressao
-                        ' The sector file pairs a 12-char sector with the 6-digit code and a
-                        ' constant "0000".
-                        cabecalho2 = cabecalho2 & dsc_setor & cod_produto & "0000" & ComCLS.PulaLinhaImpressao
-
-                    End If
+                Dim gravado As Boolean = True
+                If Not Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\CADTXT.txt", cabecalho) = True Then
+                    MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\CADTXT.txt", MsgBoxStyle.Critical, paf_nome)
+                    gravado = False
                 End If
 
-            End While
-            conecta.Close()
-            Cursor = Cursors.Default
+                If Not Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\SETORTXT.txt", cabecalho2) = True Then
+                    MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\SETORTXT.txt", MsgBoxStyle.Critical, paf_nome)
+                    gravado = False
+                End If
 
-
-            Dim gravado As Boolean = True
-            If Not Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\CADTXT.txt", cabecalho) = True Then
-                MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\CADTXT.txt", MsgBoxStyle.Critical, paf_nome)
-                gravado = False
-            End If
-
-            If Not Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\SETORTXT.txt", cabecalho2) = True Then
-                MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\SETORTXT.txt", MsgBoxStyle.Critical, paf_nome)
-                gravado = False
-            End If
-
-            If gravado Then
-                MsgBox("Arquivos C:\MS\MISTERCHEFNET\CADTXT.TXT e C:\MS\MISTERCHEFNET\SETORES.TXT gravados com sucesso.", MsgBoxStyle.Information, paf_nome)
-            End If
+                If gravado Then
+                    MsgBox("Arquivos C:\MS\MISTERCHEFNET\CADTXT.TXT e C:\MS\MISTERCHEFNET\SETORES.TXT gravados com sucesso.", MsgBoxStyle.Information, paf_nome)
+                End If
             End Using
 
         Catch ex As Exception
@@ -303,105 +303,105 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
             Cursor = Cursors.WaitCursor
             Using conecta As New SqlConnection(ConexaoDados)
-            Dim comando As New SqlCommand("Select * from Estoque Where [Não Exibir no Cardápio]=0 and setor<>'' and loja=@loja order by [código produto]", conecta)
-            comando.Parameters.AddWithValue("@loja", ConfigLoja)
+                Dim comando As New SqlCommand("Select * from Estoque Where [Não Exibir no Cardápio]=0 and setor<>'' and loja=@loja order by [código produto]", conecta)
+                comando.Parameters.AddWithValue("@loja", ConfigLoja)
 
 
-            conecta.Open()
-            Dim reader As SqlDataReader = comando.ExecuteReader()
-            Dim cabecalho, dsc_produto, dsc_unidade As String
-            Dim cod_produto, validade1, fator_conversao As String
-            dsc_unidade = ""
-            cod_produto = ""
-            dsc_produto = ""
-            fator_conversao = ""
-            validade1 = ""
-            Dim cod_referencia, dsc_setor As String
-            cod_referencia = ""
-            dsc_setor = ""
-            Dim preco As String
-            preco = ""
-            Dim familia As String
-            familia = ""
-            Dim codigoeansemx As Long
-            cabecalho = ""
-            Dim cabecalho2 As String = ""
+                conecta.Open()
+                Dim reader As SqlDataReader = comando.ExecuteReader()
+                Dim cabecalho, dsc_produto, dsc_unidade As String
+                Dim cod_produto, validade1, fator_conversao As String
+                dsc_unidade = ""
+                cod_produto = ""
+                dsc_produto = ""
+                fator_conversao = ""
+                validade1 = ""
+                Dim cod_referencia, dsc_setor As String
+                cod_referencia = ""
+                dsc_setor = ""
+                Dim preco As String
+                preco = ""
+                Dim familia As String
+                familia = ""
+                Dim codigoeansemx As Long
+                cabecalho = ""
+                Dim cabecalho2 As String = ""
 
-            While reader.Read
-
-                If Not IsDBNull(reader("Código Produto")) Then
-                    dsc_produto = Formata_Texto_Fixo("", 20, 1)
-                    dsc_setor = Formata_Texto_Fixo("", 25, 1)
-                    cod_referencia = Formata_Texto_Fixo("", 50, 1)
-                    validade1 = Formata_Texto_Fixo("", 5, 1)
-                    familia = Formata_Numero_Fixo(0, 2, 0)
-                    fator_conversao = Formata_Numero_Fixo(0, 3, 0)
-                    preco = CDbl(0).ToString("000000.00")
-                    If Not IsDBNull(reader("Nome Produto")) Then
-                        dsc_produto = Formata_Texto_Fixo(Mid(reader("Nome Produto"), 1, 20), 20, 1)
-                    End If
-                    If Not IsDBNull(reader("Setor")) Then
-                        dsc_setor = Formata_Texto_Fixo(Mid(reader("Setor"), 1, 25), 25, 1)
-                    End If
-                    If Not IsDBNull(reader("Código Referência")) Then
-                        cod_referencia = Formata_Texto_Fixo(Mid(reader("Código Referência"), 1, 50), 50, 1)
-                    End If
-
-                    If Not IsDBNull(reader("Validade2")) Then
-                        validade1 = Formata_Texto_Fixo(Mid(reader("Validade2"), 1, 5), 5, 1)
-                    End If
-
-                    If Not IsDBNull(reader("Unidade")) Then
-                        If Mid(reader("Unidade"), 1, 1) = "U" Or Mid(reader("Unidade"), 1, 1) = "P" Then
-                            dsc_unidade = "6"  'unidade loja usa 6 para unidades; 1 para quilos
-                        ElseIf reader("Unidade") = "KG" Then
-                            dsc_unidade = "1" 'KG
-                        Else
-                            dsc_unidade = "6" 'UN
-                        End If
-                    Else
-                        dsc_unidade = "6"
-                    End If
-
-                    If Not IsDBNull(reader("Receita")) Then
-                        ' Receita is written as the 2-digit family field.
-                        familia = Formata_Numero_Fixo(reader("Receita"), 2, 0)
-                    End If
-
-                    If Not IsDBNull(reader("Validade1")) Then
-                        fator_conversao = Formata_Numero_Fixo(reader("Validade1"), 3, 0)
-                    End If
+                While reader.Read
 
                     If Not IsDBNull(reader("Código Produto")) Then
-                        ' Urano uses a 4-digit code field, so the length check below allows at
-                        ' most four digits.
-                        cod_produto = Formata_Numero_Fixo(reader("Código Produto"), 4, 0)
+                        dsc_produto = Formata_Texto_Fixo("", 20, 1)
+                        dsc_setor = Formata_Texto_Fixo("", 25, 1)
+                        cod_referencia = Formata_Texto_Fixo("", 50, 1)
+                        validade1 = Formata_Texto_Fixo("", 5, 1)
+                        familia = Formata_Numero_Fixo(0, 2, 0)
+                        fator_conversao = Formata_Numero_Fixo(0, 3, 0)
+                        preco = CDbl(0).ToString("000000.00")
+                        If Not IsDBNull(reader("Nome Produto")) Then
+                            dsc_produto = Formata_Texto_Fixo(Mid(reader("Nome Produto"), 1, 20), 20, 1)
+                        End If
+                        If Not IsDBNull(reader("Setor")) Then
+                            dsc_setor = Formata_Texto_Fixo(Mid(reader("Setor"), 1, 25), 25, 1)
+                        End If
+                        If Not IsDBNull(reader("Código Referência")) Then
+                            cod_referencia = Formata_Texto_Fixo(Mid(reader("Código Referência"), 1, 50), 50, 1)
+                        End If
+
+                        If Not IsDBNull(reader("Validade2")) Then
+                            validade1 = Formata_Texto_Fixo(Mid(reader("Validade2"), 1, 5), 5, 1)
+                        End If
+
+                        If Not IsDBNull(reader("Unidade")) Then
+                            If Mid(reader("Unidade"), 1, 1) = "U" Or Mid(reader("Unidade"), 1, 1) = "P" Then
+                                dsc_unidade = "6"  'unidade loja usa 6 para unidades; 1 para quilos
+                            ElseIf reader("Unidade") = "KG" Then
+                                dsc_unidade = "1" 'KG
+                            Else
+                                dsc_unidade = "6" 'UN
+                            End If
+                        Else
+                            dsc_unidade = "6"
+                        End If
+
+                        If Not IsDBNull(reader("Receita")) Then
+                            ' Receita is written as the 2-digit family field.
+                            familia = Formata_Numero_Fixo(reader("Receita"), 2, 0)
+                        End If
+
+                        If Not IsDBNull(reader("Validade1")) Then
+                            fator_conversao = Formata_Numero_Fixo(reader("Validade1"), 3, 0)
+                        End If
+
+                        If Not IsDBNull(reader("Código Produto")) Then
+                            ' Urano uses a 4-digit code field, so the length check below allows at
+                            ' most four digits.
+                            cod_produto = Formata_Numero_Fixo(reader("Código Produto"), 4, 0)
+                        End If
+
+                        If Not IsDBNull(reader("Preço Venda")) Then
+                            ' With eight integer and decimal digits after the comma is removed, 12.5
+                            ' becomes "00001250".
+                            preco = CDbl(reader("Preço Venda")).ToString("000000.00")
+                        End If
+
+                        codigoeansemx = Convert.ToInt64(c_double(reader("Código Produto")))
+
+                        If Len(CStr(codigoeansemx).Trim) <= 4 Then
+                            ' Space-separated fields, led by the RF flag chosen above.
+                            cabecalho = cabecalho & respRF & " " & cod_produto & " " & dsc_unidade & " " & dsc_produto & " " & Replace(preco, ",", "") & " " & fator_conversao & " " & validade1 & " " & familia & " " & dsc_setor & ComCLS.PulaLinhaImpressao
+                        End If
                     End If
 
-                    If Not IsDBNull(reader("Preço Venda")) Then
-                        ' With eight integer and decimal digits after the comma is removed, 12.5
-                        ' becomes "00001250".
-                        preco = CDbl(reader("Preço Venda")).ToString("000000.00")
-                    End If
+                End While
+                conecta.Close()
 
-                    codigoeansemx = Convert.ToInt64(c_double(reader("Código Produto")))
+                Cursor = Cursors.Default
 
-                    If Len(CStr(codigoeansemx).Trim) <= 4 Then
-                        ' Space-separated fields, led by the RF flag chosen above.
-                        cabecalho = cabecalho & respRF & " " & cod_produto & " " & dsc_unidade & " " & dsc_produto & " " & Replace(preco, ",", "") & " " & fator_conversao & " " & validade1 & " " & familia & " " & dsc_setor & ComCLS.PulaLinhaImpressao
-                    End If
+                If Not Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\PRODUTOS.TXT", cabecalho) = True Then
+                    MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT", MsgBoxStyle.Critical, paf_nome)
+                Else
+                    MsgBox("Arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT gravado com sucesso.", MsgBoxStyle.Information, paf_nome)
                 End If
-
-            End While
-            conecta.Close()
-
-            Cursor = Cursors.Default
-
-            If Not Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\PRODUTOS.TXT", cabecalho) = True Then
-                MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT", MsgBoxStyle.Critical, paf_nome)
-            Else
-                MsgBox("Arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT gravado com sucesso.", MsgBoxStyle.Information, paf_nome)
-            End If
             End Using
 
         Catch ex As Exception

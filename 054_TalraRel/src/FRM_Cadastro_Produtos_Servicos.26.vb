@@ -159,27 +159,27 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                                          Dim App As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application
                                          Dim MyBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
                                          Try
-                                         MyBook = App.Workbooks.Open(fileName)
+                                             MyBook = App.Workbooks.Open(fileName)
 
-                                         For Each sheet In MyBook.Sheets
-                                             Dim MySheet As Microsoft.Office.Interop.Excel.Worksheet = CType(sheet, Microsoft.Office.Interop.Excel.Worksheet)
-                                             ' Every sheet in the workbook is read. A sheet with
-                                             ' no used rows is skipped.
-                                             Dim numRows As Integer = MySheet.UsedRange.Rows.Count
-                                             If numRows <> 0 Then
-                                                 Dim MyValues As Microsoft.Office.Interop.Excel.Range = MySheet.Range(MySheet.Cells(1, 1), MySheet.Cells(numRows, 14))
+                                             For Each sheet In MyBook.Sheets
+                                                 Dim MySheet As Microsoft.Office.Interop.Excel.Worksheet = CType(sheet, Microsoft.Office.Interop.Excel.Worksheet)
+                                                 ' Every sheet in the workbook is read. A sheet with
+                                                 ' no used rows is skipped.
+                                                 Dim numRows As Integer = MySheet.UsedRange.Rows.Count
+                                                 If numRows <> 0 Then
+                                                     Dim MyValues As Microsoft.Office.Interop.Excel.Range = MySheet.Range(MySheet.Cells(1, 1), MySheet.Cells(numRows, 14))
 
-                                                 For row = 1 To numRows
-                                                     ' Each call passes a one-cell range for column 1 of
-                                                     ' the row. The callee reads further columns through
-                                                     ' MyValues(1, n), which Excel resolves relative to
-                                                     ' that cell, so (1, 13) is column 13 of the same
-                                                     ' row.
-                                                     importarItensPIS_COFINS_IPI(MyValues(row, 1), encerrarVigencia)
-                                                 Next
-                                             End If
+                                                     For row = 1 To numRows
+                                                         ' Each call passes a one-cell range for column 1 of
+                                                         ' the row. The callee reads further columns through
+                                                         ' MyValues(1, n), which Excel resolves relative to
+                                                         ' that cell, so (1, 13) is column 13 of the same
+                                                         ' row.
+                                                         importarItensPIS_COFINS_IPI(MyValues(row, 1), encerrarVigencia)
+                                                     Next
+                                                 End If
 
-                                         Next
+                                             Next
                                          Finally
                                              If MyBook IsNot Nothing Then
                                                  MyBook.Close()
