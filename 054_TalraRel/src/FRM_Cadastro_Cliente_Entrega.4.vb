@@ -379,7 +379,7 @@ Partial Public Class FRM_Cadastro_Cliente_Entrega
     End Function
 
     Private Function FormataDigitos(ByVal valor As String, ByVal mascara As String) As String
-        Dim digitos As String = New String(valor.Where(AddressOf Char.IsDigit).ToArray())
+        Dim digitos As String = ComCLS.SomenteNumeros(valor)
         Dim numero As Long
         If Long.TryParse(digitos, numero) Then
             Return numero.ToString(mascara)
