@@ -63,7 +63,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             BtGravaRegistro(False)
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
 
     End Sub
@@ -74,7 +75,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             BotaoExcluir()
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
 
     End Sub
@@ -104,7 +106,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             CompensaRegistroUM(True)
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
 
 
@@ -118,7 +121,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             CompensaRegistroMultiplo()
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
 
     End Sub
@@ -178,7 +182,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             FuncoesDados.ExportaRelatoriosExcel(GridControl1, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosGradeLivroCaixa.xls", "Arquivos Excel (*.xls)|*.xls")
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
 
     End Sub
