@@ -718,8 +718,6 @@ Public Class FRM_Exporta_Cadastro_Clientes
 
         Catch ex As Exception
             MsgBox(ex.Message)
-        Finally
-            lblAguarde.Visible = True
         End Try
     End Function
     Private Function CopiaClientesWS() As Boolean

@@ -872,8 +872,6 @@ Public Class FRM_Exporta_Cadastro_Funcionario
             CopiaWS = True
         Catch ex As Exception
             MsgBox(ex.Message)
-        Finally
-            lblAguarde.Visible = True
         End Try
     End Function
 
