@@ -914,39 +914,27 @@ Public Class FRM_Exporta_Cadastro_Funcionario
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Data Nascimento", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Data Admissão", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Data Demissão", False, ""), _
-                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Habilitado", False, "")), _
+                                         CBoolMister(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Habilitado", False, "")), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Observação", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Senha", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Comissão", False, ""), _
-                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Tablita", False, "")), _
+                                         CBoolMister(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Tablita", False, "")), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Mão Touch Screen", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "DDD", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Loja", False, ""), _
-                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Perfil", False, "")), _
+                                         CBoolMister(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Perfil", False, "")), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Membro de Perfil", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Repique", False, ""), _
-                                         TextoParaInteiro(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "IBGE Cidade", False, "")), _
-                                         TextoParaInteiro(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "IBGE Estado", False, "")), _
+                                         CInt(CDblMister(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "IBGE Cidade", False, ""))), _
+                                         CInt(CDblMister(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "IBGE Estado", False, ""))), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Numero", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Complemento", False, ""), _
-                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Agente", False, "")))
+                                         CBoolMister(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Agente", False, "")))
             Next
             CopiaFuncionariosWS = True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-    End Function
-
-    Private Function TextoParaBooleano(ByVal Valor As Object) As Boolean
-        Dim Texto As String = CStr(Valor)
-        If String.IsNullOrEmpty(Texto) Then Return False
-        Return CBool(Texto)
-    End Function
-
-    Private Function TextoParaInteiro(ByVal Valor As Object) As Integer
-        Dim Texto As String = CStr(Valor)
-        If String.IsNullOrEmpty(Texto) Then Return 0
-        Return CInt(Texto)
     End Function
 
     Private Function CopiaFuncionariosAcessosWS(ByVal Loja As String) As Boolean
@@ -974,10 +962,10 @@ Public Class FRM_Exporta_Cadastro_Funcionario
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Código Funcionário", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Tela", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Modulo", False, ""), _
-                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Incluir", False, "")), _
-                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Gravar", False, "")), _
-                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Excluir", False, "")), _
-                                         TextoParaBooleano(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Visualizar", False, "")), _
+                                         CBoolMister(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Incluir", False, "")), _
+                                         CBoolMister(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Gravar", False, "")), _
+                                         CBoolMister(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Excluir", False, "")), _
+                                         CBoolMister(C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Visualizar", False, "")), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Operador", False, ""), _
                                          C_dsNullCampo(DS.Tables(0).Rows(IntLINHA), "Loja", False, ""))
             Next
