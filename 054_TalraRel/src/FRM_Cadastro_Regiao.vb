@@ -338,14 +338,9 @@ Public Class FRM_Cadastro_Regiao
 
             i = FuncoesDados.ComCLS.CarregaDropGrid(ClassesDraveDex.Configuracoes.Config.ConexaoDados, "Execute Regiao_Seleciona_NOME " & FuncoesDados.Formata_Texto_Dados(txtNome.Text), "", False)
 
-            ' A single match is allowed only when the stored name of this record already equals the
-            ' new name. This lets a record keep its own name when saved.
-            Dim bOutroRegistro As Boolean = False
-            If Not i Is Nothing AndAlso i.Rows.Count = 1 Then
-                Dim rsAtual As DataSet = FuncoesDados.ComCLS.RetornaDataSet(ClassesDraveDex.Configuracoes.Config.ConexaoDados, "Execute Regiao_Seleciona_Registro " & FuncoesDados.Formata_Texto_Dados(txtCodigo.Text), ClassesDraveDex.Configuracoes.Config.TemWEB, True)
-                bOutroRegistro = rsAtual.Tables(0).Rows.Count = 0 OrElse StrComp(Trim(Convert.ToString(rsAtual.Tables(0).Rows(0).Item("NOME_REGIAO"))), Trim(txtNome.Text), CompareMethod.Text) <> 0
-            End If
-            If Not i Is Nothing AndAlso (i.Rows.Count > 1 Or bOutroRegistro) Then
+            ' A single match is allowed only when it is this record itself. This lets a record keep
+            ' its own name when saved.
+            If Not i Is Nothing AndAlso (i.Rows.Count > 1 Or (i.Rows.Count = 1 AndAlso Convert.ToString(i.Rows(0).Item("CODIGO_REGIAO")) <> txtCodigo.Text)) Then
                 MsgBox("Já existe uma região cadastrada com esse nome!", MsgBoxStyle.Exclamation, ClassesDraveDex.Configuracoes.Config.paf_nome)
                 FuncoesDados.LimpaeFoco(txtNome, False)
                 Exit Function
