@@ -112,57 +112,57 @@ Partial Public Class FRM_Conta_Corrente_Assinada
 
                 Using BancoDadosLocal As SqlClient.SqlConnection = New SqlClient.SqlConnection(Config.ConexaoDados)
 
-                Dim BancoDadosTemporario_COMANDOSQL As SqlClient.SqlCommand
-                BancoDadosTemporario_COMANDOSQL = New SqlClient.SqlCommand("SELECT * FROM [Caixas em Uso] ORDER BY [Nome Caixa]", BancoDadosLocal)
+                    Dim BancoDadosTemporario_COMANDOSQL As SqlClient.SqlCommand
+                    BancoDadosTemporario_COMANDOSQL = New SqlClient.SqlCommand("SELECT * FROM [Caixas em Uso] ORDER BY [Nome Caixa]", BancoDadosLocal)
 
-                BancoDadosLocal.Open()
+                    BancoDadosLocal.Open()
 
-                Using BancoDadosTemporario_DADOSLEITOR As SqlClient.SqlDataReader = BancoDadosTemporario_COMANDOSQL.ExecuteReader
+                    Using BancoDadosTemporario_DADOSLEITOR As SqlClient.SqlDataReader = BancoDadosTemporario_COMANDOSQL.ExecuteReader
 
-                Dim InstanciaTeste As String
+                        Dim InstanciaTeste As String
 
-                ' Registers are tried in name order. The first one that is reachable, passes the
-                ' linked-server check and returns at least one "Código Produto" row supplies the
-                ' list. If none match, the grid stays empty and the function still returns True.
-                Do While BancoDadosTemporario_DADOSLEITOR.Read
+                        ' Registers are tried in name order. The first one that is reachable, passes the
+                        ' linked-server check and returns at least one "Código Produto" row supplies the
+                        ' list. If none match, the grid stays empty and the function still returns True.
+                        Do While BancoDadosTemporario_DADOSLEITOR.Read
 
-                    InstanciaTeste = Config.TestarInstancia(Config.InstanciaDadosLocal, BancoDadosTemporario_DADOSLEITOR(0).ToString)
+                            InstanciaTeste = Config.TestarInstancia(Config.InstanciaDadosLocal, BancoDadosTemporario_DADOSLEITOR(0).ToString)
 
-                    If ComCLS.ConexaoRemotaPC(InstanciaTeste) Then
+                            If ComCLS.ConexaoRemotaPC(InstanciaTeste) Then
 
-                        If ClassesMisterChefNet.BancoDados.Util.LinkedServer.linkedRemotoValida(CStr(BancoDadosTemporario_DADOSLEITOR(0)), Config.ConexaoDados) Then
+                                If ClassesMisterChefNet.BancoDados.Util.LinkedServer.linkedRemotoValida(CStr(BancoDadosTemporario_DADOSLEITOR(0)), Config.ConexaoDados) Then
 
-                            ' The connection string is built from the register instance and the
-                            ' local login, with pooling turned off.
-                            arzSQL_Caminho = "data source=" & InstanciaTeste & ";DataBase=" & Config.BancoDados & ";UID=" & Config.UsuarioDadosLocal & "; pwd=" & Config.SenhaDadosLocal & ";Pooling = false;"
+                                    ' The connection string is built from the register instance and the
+                                    ' local login, with pooling turned off.
+                                    arzSQL_Caminho = "data source=" & InstanciaTeste & ";DataBase=" & Config.BancoDados & ";UID=" & Config.UsuarioDadosLocal & "; pwd=" & Config.SenhaDadosLocal & ";Pooling = false;"
 
-                            Dim arzTempConexaoLocal As SqlClient.SqlConnection
-                            arzTempConexaoLocal = New SqlClient.SqlConnection(arzSQL_Caminho)
+                                    Dim arzTempConexaoLocal As SqlClient.SqlConnection
+                                    arzTempConexaoLocal = New SqlClient.SqlConnection(arzSQL_Caminho)
 
-                            arzSQL = "SELECT "
-                            arzSQL = arzSQL + "	[Código Produto], "
-                            arzSQL = arzSQL + "	[Nome Produto], "
-                            arzSQL = arzSQL + "	CAST([Quantidade] As nvarchar) as [Quantidade], "
-                            arzSQL = arzSQL + "	[Quantidade] * [Preço] as [Valor] "
-                            arzSQL = arzSQL + "FROM "
-                            arzSQL = arzSQL + "	[Produto Local] "
-                            arzSQL = arzSQL + "WHERE "
-                            arzSQL = arzSQL + "	[Nº Cupom] = " + crtNumero(CUPOM) + " AND [Composição] = 0 "
-                            arzSQL = arzSQL + "ORDER BY "
-                            arzSQL = arzSQL + "    [Contador Inteiros], "
-                            arzSQL = arzSQL + "    [Data/Hora Venda]"
+                                    arzSQL = "SELECT "
+                                    arzSQL = arzSQL + "	[Código Produto], "
+                                    arzSQL = arzSQL + "	[Nome Produto], "
+                                    arzSQL = arzSQL + "	CAST([Quantidade] As nvarchar) as [Quantidade], "
+                                    arzSQL = arzSQL + "	[Quantidade] * [Preço] as [Valor] "
+                                    arzSQL = arzSQL + "FROM "
+                                    arzSQL = arzSQL + "	[Produto Local] "
+                                    arzSQL = arzSQL + "WHERE "
+                                    arzSQL = arzSQL + "	[Nº Cupom] = " + crtNumero(CUPOM) + " AND [Composição] = 0 "
+                                    arzSQL = arzSQL + "ORDER BY "
+                                    arzSQL = arzSQL + "    [Contador Inteiros], "
+                                    arzSQL = arzSQL + "    [Data/Hora Venda]"
 
-                            If ComCLS.ProcuraCampos1("Código Produto", arzSQL_Caminho, arzSQL, False) Then
-                                GoTo CarregaGrid
+                                    If ComCLS.ProcuraCampos1("Código Produto", arzSQL_Caminho, arzSQL, False) Then
+                                        GoTo CarregaGrid
+                                    End If
+
+                                End If
+
                             End If
 
-                        End If
+                        Loop
 
-                    End If
-
-                Loop
-
-                End Using
+                    End Using
                 End Using
 
                 GoTo Fim

@@ -74,29 +74,29 @@ Public Class FRM_Edita_Compra
             PreencheCbFrete = False
 
             Using SqlConnection1 As New SqlClient.SqlConnection(Config.ConexaoDados)
-            ' The inner query picks the newest Vigencia on or before the given date for this
-            ' Registro and Campo. The outer query then returns every row whose Vigencia equals
-            ' that one.
-            Dim SqlCommand1 As New SqlClient.SqlCommand("SELECT * FROM [Vigencia_Campos_SPED] WHERE Vigencia = (SELECT TOP 1 [Vigencia] FROM [Vigencia_Campos_SPED] WHERE [Vigencia] <= " & C_dateCampo(dataVigencia) & " AND Registro = " & C_strCampo(Registro, False, 1, False) & " AND Campo = " & C_strCampo(Campo, False, 1, False) & " ORDER BY Vigencia DESC)", SqlConnection1)
+                ' The inner query picks the newest Vigencia on or before the given date for this
+                ' Registro and Campo. The outer query then returns every row whose Vigencia equals
+                ' that one.
+                Dim SqlCommand1 As New SqlClient.SqlCommand("SELECT * FROM [Vigencia_Campos_SPED] WHERE Vigencia = (SELECT TOP 1 [Vigencia] FROM [Vigencia_Campos_SPED] WHERE [Vigencia] <= " & C_dateCampo(dataVigencia) & " AND Registro = " & C_strCampo(Registro, False, 1, False) & " AND Campo = " & C_strCampo(Campo, False, 1, False) & " ORDER BY Vigencia DESC)", SqlConnection1)
 
-            SqlConnection1.Open()
-            RetornoSqlDataReader = SqlCommand1.ExecuteReader
+                SqlConnection1.Open()
+                RetornoSqlDataReader = SqlCommand1.ExecuteReader
 
-            While RetornoSqlDataReader.Read
-                If IsDBNull(RetornoSqlDataReader.Item("Valor")) = False And IsDBNull(RetornoSqlDataReader.Item("Descricao")) = False Then
-                    ' Valor becomes the id and Descricao the display text; the TipoItem
-                    ' constructor takes the id first.
-                    listaFrete.Add(New TipoItem(RetornoSqlDataReader.Item("Valor"), RetornoSqlDataReader.Item("Descricao")))
+                While RetornoSqlDataReader.Read
+                    If IsDBNull(RetornoSqlDataReader.Item("Valor")) = False And IsDBNull(RetornoSqlDataReader.Item("Descricao")) = False Then
+                        ' Valor becomes the id and Descricao the display text; the TipoItem
+                        ' constructor takes the id first.
+                        listaFrete.Add(New TipoItem(RetornoSqlDataReader.Item("Valor"), RetornoSqlDataReader.Item("Descricao")))
+                    End If
+                End While
+                ' An empty list returns False, so the caller leaves the combo unbound. Any error also
+                ' leaves the result False.
+                If listaFrete.Count = 0 Then
+                    PreencheCbFrete = False
+                    Exit Function
                 End If
-            End While
-            ' An empty list returns False, so the caller leaves the combo unbound. Any error also
-            ' leaves the result False.
-            If listaFrete.Count = 0 Then
-                PreencheCbFrete = False
-                Exit Function
-            End If
 
-            PreencheCbFrete = True
+                PreencheCbFrete = True
             End Using
         Catch ex As Exception
 
@@ -109,21 +109,21 @@ Public Class FRM_Edita_Compra
             SelecionaCbFrete = ""
 
             Using SqlConnection1 As New SqlClient.SqlConnection(Config.ConexaoDados)
-            ' Same vigência lookup as PreencheCbFrete, narrowed to rows whose VALOR equals indice.
-            ' If several rows match, the last one read wins. The result is "" when nothing matches
-            ' or on any error.
-            Dim SqlCommand1 As New SqlClient.SqlCommand("SELECT * FROM [Vigencia_Campos_SPED] WHERE Vigencia = (SELECT TOP 1 [Vigencia] FROM [Vigencia_Campos_SPED] WHERE [Vigencia] <= " & C_dateCampo(dataVigencia) & " AND Registro = " & C_strCampo(Registro, False, 1, False) & " AND Campo = " & C_strCampo(Campo, False, 1, False) & " ORDER BY Vigencia DESC) AND VALOR = @indice", SqlConnection1)
-            SqlCommand1.Parameters.AddWithValue("@indice", indice)
+                ' Same vigência lookup as PreencheCbFrete, narrowed to rows whose VALOR equals indice.
+                ' If several rows match, the last one read wins. The result is "" when nothing matches
+                ' or on any error.
+                Dim SqlCommand1 As New SqlClient.SqlCommand("SELECT * FROM [Vigencia_Campos_SPED] WHERE Vigencia = (SELECT TOP 1 [Vigencia] FROM [Vigencia_Campos_SPED] WHERE [Vigencia] <= " & C_dateCampo(dataVigencia) & " AND Registro = " & C_strCampo(Registro, False, 1, False) & " AND Campo = " & C_strCampo(Campo, False, 1, False) & " ORDER BY Vigencia DESC) AND VALOR = @indice", SqlConnection1)
+                SqlCommand1.Parameters.AddWithValue("@indice", indice)
 
-            SqlConnection1.Open()
-            RetornoSqlDataReader = SqlCommand1.ExecuteReader
+                SqlConnection1.Open()
+                RetornoSqlDataReader = SqlCommand1.ExecuteReader
 
-            While RetornoSqlDataReader.Read
-                If IsDBNull(RetornoSqlDataReader.Item("Descricao")) = False Then
-                    SelecionaCbFrete = RetornoSqlDataReader.Item("Descricao")
+                While RetornoSqlDataReader.Read
+                    If IsDBNull(RetornoSqlDataReader.Item("Descricao")) = False Then
+                        SelecionaCbFrete = RetornoSqlDataReader.Item("Descricao")
 
-                End If
-            End While
+                    End If
+                End While
             End Using
         Catch ex As Exception
 

@@ -163,29 +163,29 @@ Partial Public Class FRM_Lista_Produtos
                 ' above (in "Cardápio Fracionados" mode only the reference search, so the
                 ' fractional query stays); its result is the text passed to CarregaGridTotalLocal.
                 If TipoBusca <> "Cardápio Fracionados" OrElse opcao = 4 Then
-                Select Case opcao
-                    Case 0
-                        mSql = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto, b.CodigoReferencia AS [Código Referência],[Código Fornecedor] From Estoque left join EstoqueFornecedores b on [Estoque].[Código Produto] = b.CodigoProduto_FK and [Estoque].[Loja] = b.CodigoLoja_FK and b.CodigoFornecedor_FK = " & ValorNumericoSql(sCodigoFornecedor) & " where [Código Produto]=" & ValorNumericoSql(Formata_Numerico_Dados(txtBuscaRapida.Text)) & sComplemento & " and [ExibirComoAdicional]= 0 And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
-                    Case 1
-                        mSql = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto, b.CodigoReferencia AS [Código Referência],[Código Fornecedor] From Estoque left join EstoqueFornecedores b on [Estoque].[Código Produto] = b.CodigoProduto_FK and [Estoque].[Loja] = b.CodigoLoja_FK and b.CodigoFornecedor_FK = " & ValorNumericoSql(sCodigoFornecedor) & " where [Nome Produto] like '%" & TextoLikeSql(txtBuscaRapida.Text) & "%'" & sComplemento & " and [ExibirComoAdicional]= 0  And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
-                    Case 2
-                        mSql = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto, b.CodigoReferencia AS [Código Referência],[Código Fornecedor] From Estoque left join EstoqueFornecedores b on [Estoque].[Código Produto] = b.CodigoProduto_FK and [Estoque].[Loja] = b.CodigoLoja_FK and b.CodigoFornecedor_FK = " & ValorNumericoSql(sCodigoFornecedor) & " where [Grupo] like '%" & TextoLikeSql(txtBuscaRapida.Text) & "%'" & sComplemento & " and [ExibirComoAdicional]= 0  And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
-                    Case 3
-                        mSql = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto, b.CodigoReferencia AS [Código Referência],[Código Fornecedor] From Estoque left join EstoqueFornecedores b on [Estoque].[Código Produto] = b.CodigoProduto_FK and [Estoque].[Loja] = b.CodigoLoja_FK and b.CodigoFornecedor_FK = " & ValorNumericoSql(sCodigoFornecedor) & " where [Subgrupo] like '%" & TextoLikeSql(txtBuscaRapida.Text) & "%'" & sComplemento & " and [ExibirComoAdicional]= 0  And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
-                    ' INNER join lists only products with a supplier link whose CodigoReferencia
-                    ' equals the typed value, one row per matching link. The supplier code comes
-                    ' from that link, so in Cardápio mode matches from every supplier appear.
-                    Case 4 'Por referencia
-                        mSql = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto, b.CodigoReferencia AS [Código Referência],b.[CodigoFornecedor_FK] AS [Código Fornecedor] From Estoque INNER join EstoqueFornecedores b on [Estoque].[Código Produto] = b.CodigoProduto_FK and [Estoque].[Loja] = b.CodigoLoja_FK " & sComplementoFornecedor & " where b.[CodigoReferencia]=" & ValorNumericoSql(Formata_Numerico_Dados(txtBuscaRapida.Text)) & sComplemento & " and [ExibirComoAdicional]= 0  And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
-                    ' Replace acts on every occurrence, so a complement may carry "And (" only at
-                    ' its start. Example: " And ([Produto Composto])= 1 " becomes " ([Produto
-                    ' Composto])= 1 ".
-                    Case 5 'ALL
-                        mSql = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto, b.CodigoReferencia AS [Código Referência],[Código Fornecedor] From Estoque left join EstoqueFornecedores b on [Estoque].[Código Produto] = b.CodigoProduto_FK and [Estoque].[Loja] = b.CodigoLoja_FK and b.CodigoFornecedor_FK = " & ValorNumericoSql(sCodigoFornecedor) & " where " & Replace(sComplemento, "And (", "(") & " and [ExibirComoAdicional]= 0  And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
-                    Case Else
+                    Select Case opcao
+                        Case 0
+                            mSql = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto, b.CodigoReferencia AS [Código Referência],[Código Fornecedor] From Estoque left join EstoqueFornecedores b on [Estoque].[Código Produto] = b.CodigoProduto_FK and [Estoque].[Loja] = b.CodigoLoja_FK and b.CodigoFornecedor_FK = " & ValorNumericoSql(sCodigoFornecedor) & " where [Código Produto]=" & ValorNumericoSql(Formata_Numerico_Dados(txtBuscaRapida.Text)) & sComplemento & " and [ExibirComoAdicional]= 0 And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
+                        Case 1
+                            mSql = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto, b.CodigoReferencia AS [Código Referência],[Código Fornecedor] From Estoque left join EstoqueFornecedores b on [Estoque].[Código Produto] = b.CodigoProduto_FK and [Estoque].[Loja] = b.CodigoLoja_FK and b.CodigoFornecedor_FK = " & ValorNumericoSql(sCodigoFornecedor) & " where [Nome Produto] like '%" & TextoLikeSql(txtBuscaRapida.Text) & "%'" & sComplemento & " and [ExibirComoAdicional]= 0  And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
+                        Case 2
+                            mSql = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto, b.CodigoReferencia AS [Código Referência],[Código Fornecedor] From Estoque left join EstoqueFornecedores b on [Estoque].[Código Produto] = b.CodigoProduto_FK and [Estoque].[Loja] = b.CodigoLoja_FK and b.CodigoFornecedor_FK = " & ValorNumericoSql(sCodigoFornecedor) & " where [Grupo] like '%" & TextoLikeSql(txtBuscaRapida.Text) & "%'" & sComplemento & " and [ExibirComoAdicional]= 0  And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
+                        Case 3
+                            mSql = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto, b.CodigoReferencia AS [Código Referência],[Código Fornecedor] From Estoque left join EstoqueFornecedores b on [Estoque].[Código Produto] = b.CodigoProduto_FK and [Estoque].[Loja] = b.CodigoLoja_FK and b.CodigoFornecedor_FK = " & ValorNumericoSql(sCodigoFornecedor) & " where [Subgrupo] like '%" & TextoLikeSql(txtBuscaRapida.Text) & "%'" & sComplemento & " and [ExibirComoAdicional]= 0  And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
+                        ' INNER join lists only products with a supplier link whose CodigoReferencia
+                        ' equals the typed value, one row per matching link. The supplier code comes
+                        ' from that link, so in Cardápio mode matches from every supplier appear.
+                        Case 4 'Por referencia
+                            mSql = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto, b.CodigoReferencia AS [Código Referência],b.[CodigoFornecedor_FK] AS [Código Fornecedor] From Estoque INNER join EstoqueFornecedores b on [Estoque].[Código Produto] = b.CodigoProduto_FK and [Estoque].[Loja] = b.CodigoLoja_FK " & sComplementoFornecedor & " where b.[CodigoReferencia]=" & ValorNumericoSql(Formata_Numerico_Dados(txtBuscaRapida.Text)) & sComplemento & " and [ExibirComoAdicional]= 0  And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
+                        ' Replace acts on every occurrence, so a complement may carry "And (" only at
+                        ' its start. Example: " And ([Produto Composto])= 1 " becomes " ([Produto
+                        ' Composto])= 1 ".
+                        Case 5 'ALL
+                            mSql = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto, b.CodigoReferencia AS [Código Referência],[Código Fornecedor] From Estoque left join EstoqueFornecedores b on [Estoque].[Código Produto] = b.CodigoProduto_FK and [Estoque].[Loja] = b.CodigoLoja_FK and b.CodigoFornecedor_FK = " & ValorNumericoSql(sCodigoFornecedor) & " where " & Replace(sComplemento, "And (", "(") & " and [ExibirComoAdicional]= 0  And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
+                        Case Else
 
 
-                End Select
+                    End Select
                 End If
 
             End If
