@@ -96,7 +96,6 @@ Partial Public Class FRM_Lista_Produtos
             Select Case Me.TipoBusca
                 Case "Cardápio Fracionados"
                     'Visual para configuração do sistema fracionados
-                    SelecaoBusca = "SELECT DISTINCT([Subgrupo]) FROM [Estoque] WHERE [Loja] = " & FuncoesDados.Formata_Numerico_Dados(ConfigLoja) & " AND [Não Exibir no Cardápio] = 0 AND [Permitir Venda Fracionada] = 1  and [ExibirComoAdicional]= 0 ORDER BY [Subgrupo]"
                     ColCodigo.OptionsFilter.AllowFilter = False
                     ColProduto.OptionsFilter.AllowFilter = False
                     ColPrecoCompra.OptionsFilter.AllowFilter = False
