@@ -16,8 +16,6 @@ Partial Public Class FRM_Cotacao_Preco
             UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Function
-    Private blnGravacaoFalhou As Boolean
-
     Private Function GravarCotacao(ByVal Exibir As Boolean) As Boolean
         GravarCotacao = False
         Try

@@ -74,6 +74,7 @@ Partial Public Class FRM_Cotacao_Preco
     Dim InicioTela As Boolean = False
     Dim NumeroLojasSelecionadas As Integer = 0
     Dim SelecionouLojas As Boolean = False
+    Dim blnGravacaoFalhou As Boolean
     ''' <summary>
     ''' These start as empty strings rather than Nothing, so instance members such as Length can be
     ''' called before any assignment without a null check.
