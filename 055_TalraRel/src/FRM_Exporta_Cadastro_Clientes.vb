@@ -551,14 +551,14 @@ Public Class FRM_Exporta_Cadastro_Clientes
                 C_dsNullCampo(ds.Tables(0).Rows(n), "CPF", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Cartão de Crédito", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Nº Cartão", False, ""), _
-                TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(n), "Cheque Sem Fundo", False, "")), _
+                CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(n), "Cheque Sem Fundo", False, "")), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Data Nascimento", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Tipo", False, ""), _
-                TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(n), "Mala Direta", False, "")), _
+                CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(n), "Mala Direta", False, "")), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Observação", False, ""), _
-                TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(n), "Fidelidade", False, "")), _
-                TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(n), "Homem", False, "")), _
-                TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(n), "Não aceitar Pendura", False, "")), _
+                CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(n), "Fidelidade", False, "")), _
+                CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(n), "Homem", False, "")), _
+                CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(n), "Não aceitar Pendura", False, "")), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Taxa Entrega", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "www", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Desconto", False, ""), _
@@ -569,15 +569,15 @@ Public Class FRM_Exporta_Cadastro_Clientes
                 C_dsNullCampo(ds.Tables(0).Rows(n), "GUID", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Código Externo", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Observação Bloqueio", False, ""), _
-                TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(n), "Cliente Especial", False, "")), _
+                CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(n), "Cliente Especial", False, "")), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Texto Sugestão", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Código Segurança Cartão", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Validade Cartão", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Tipo Midia", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Tipo Moradia", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Contador CEP", False, ""), _
-                TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(n), "Atualizado", False, "")), _
-                TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(n), "Novo", False, "")), _
+                CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(n), "Atualizado", False, "")), _
+                CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(n), "Novo", False, "")), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "CNPJ Empresa", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Nome Empresa", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Código Setor Empresa", False, ""), _
@@ -595,12 +595,6 @@ Public Class FRM_Exporta_Cadastro_Clientes
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-    End Function
-
-    Private Function TextoParaBooleano(ByVal Valor As Object) As Boolean
-        Dim Texto As String = CStr(Valor)
-        If String.IsNullOrEmpty(Texto) Then Return False
-        Return CBool(Texto)
     End Function
 
     Private Function TextoParaInteiro(ByVal Valor As Object) As Integer

@@ -625,15 +625,15 @@ Public Class FRM_Exporta_Cadastro_Funcionario
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Data Nascimento", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Data Admissão", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Data Demissão", False, ""),
-                                            TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Habilitado", False, "")),
+                                            CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Habilitado", False, "")),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Observação", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Senha", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Comissão", False, ""),
-                                            TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Tablita", False, "")),
+                                            CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Tablita", False, "")),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Mão Touch Screen", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "DDD", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Loja", False, ""),
-                                            TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Perfil", False, "")),
+                                            CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Perfil", False, "")),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Membro de Perfil", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Repique", False, ""),
                                             TextoParaInteiro(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "IBGE Cidade", False, "")),
@@ -647,12 +647,6 @@ Public Class FRM_Exporta_Cadastro_Funcionario
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OKOnly, Nothing)
         End Try
-    End Function
-
-    Private Function TextoParaBooleano(ByVal Valor As Object) As Boolean
-        Dim Texto As String = CStr(Valor)
-        If String.IsNullOrEmpty(Texto) Then Return False
-        Return CBool(Texto)
     End Function
 
     Private Function TextoParaInteiro(ByVal Valor As Object) As Integer
@@ -681,10 +675,10 @@ Public Class FRM_Exporta_Cadastro_Funcionario
                         C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Código Funcionário", False, ""),
                         C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Tela", False, ""),
                         C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Modulo", False, ""),
-                        TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Incluir", False, "")),
-                        TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Gravar", False, "")),
-                        TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Excluir", False, "")),
-                        TextoParaBooleano(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Visualizar", False, "")),
+                        CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Incluir", False, "")),
+                        CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Gravar", False, "")),
+                        CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Excluir", False, "")),
+                        CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Visualizar", False, "")),
                         C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Operador", False, ""),
                         C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Loja", False, "")
                 )
