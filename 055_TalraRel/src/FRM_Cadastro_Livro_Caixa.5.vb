@@ -414,7 +414,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             ' True marks the entry as cleared.
             CompensaRegistroUM(True)
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, UsarCLS.paf_nome)
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
 

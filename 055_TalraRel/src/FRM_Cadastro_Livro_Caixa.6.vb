@@ -71,7 +71,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
         Try
             CompensaRegistroMultiplo()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, UsarCLS.paf_nome)
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
     Private Function CompensaRegistroMultiplo() As Boolean
@@ -151,7 +152,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
         Try
             BtGravaRegistro(False)
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, UsarCLS.paf_nome)
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
     Private Function BtGravaRegistro(ByVal Compensar As Boolean) As Boolean
@@ -225,7 +227,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
         Try
             BotaoExcluir()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, UsarCLS.paf_nome)
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
     Private Function BotaoExcluir() As Boolean

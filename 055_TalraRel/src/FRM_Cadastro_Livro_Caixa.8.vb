@@ -159,7 +159,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             End If
             FuncoesDados.ExportaRelatoriosExcel(Me.GridControl1, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosGradeLivroCaixa.xls", "Arquivos Excel (*.xls)|*.xls")
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, UsarCLS.paf_nome)
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
 
     End Sub
