@@ -235,14 +235,18 @@ Public Class FRM_Suporte_Copia_Banco_Dados
                     ' that leaves a processed item checked makes later statements act on the wrong
                     ' table.
                     sInsert = ComCLS.PreparaCamposInsert(configuracoes.Config.ConexaoDadosLocal, CheckedListBox1.CheckedItems(0), True, bIdentityInsert)
+                    Select Case CheckedListBox1.CheckedItems(0).ToString
+                        Case "IBGE Municipio", "IBGE UF", "Mega_b"
+                            ' These tables are never copied and keep whatever the copied database
+                            ' file holds. They are unchecked here so the CheckedItems(0) rule
+                            ' still holds for the next table.
+                            CheckedListBox1.SetItemChecked(i, False)
+                            GoTo ProximaTabela
+                    End Select
                     ' This clears any rows the template file already holds for this table, so the
                     ' insert does not duplicate them.
                     pQuery = " DELETE FROM [Suporte].dbo.[" & CheckedListBox1.CheckedItems(0) & "]"
-                    Select Case CheckedListBox1.CheckedItems(0).ToString
-                        Case "IBGE Municipio", "IBGE UF", "Mega_b"
-                        Case Else
-                            QueryExecuteBD(DestinationConnectionString, pQuery, False)
-                    End Select
+                    QueryExecuteBD(DestinationConnectionString, pQuery, False)
 
                     pQuery = ""
                     If bIdentityInsert = True Then
@@ -278,12 +282,6 @@ Public Class FRM_Suporte_Copia_Banco_Dados
                             ' 01/03 to 05/03, rows from 01/03 00:00:00 through 05/03 23:59:59 are
                             ' copied.
                             pQuery = pQuery + " WHERE [Data/Hora Abertura] >= " & Formata_DataRelatorios_Dados_ST(txtData1.Text, "00:00:00") & " AND [Data/Hora Abertura] <= " & Formata_DataRelatorios_Dados_ST(txtData2.Text, "23:59:59")
-                        Case "IBGE Municipio", "IBGE UF", "Mega_b"
-                            ' These tables are never copied and keep whatever the copied database
-                            ' file holds. They are unchecked here so the CheckedItems(0) rule
-                            ' still holds for the next table.
-                            CheckedListBox1.SetItemChecked(i, False)
-                            GoTo ProximaTabela
                         Case Else
                     End Select
 
