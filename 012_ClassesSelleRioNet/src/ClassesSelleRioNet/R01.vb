@@ -263,7 +263,8 @@ Public Class R01
         ' prints four digits and shifts the line. The registration numbers and dates pass through
         ' LimparTexto before padding, while names, versions and the MD5 code are written as
         ' stored. A property left Nothing prints as an empty value, blank-padded to its width
-        ' where the format gives one, and does not raise an error.
+        ' where the format gives one (the three zero-padded registration numbers as zeros), and
+        ' does not raise an error.
         GerarTextoFormatado = String.Format(formatoA01, New Object() {TipoRegistro, _
                                                     NumeroFabricacao, _
                                                     MFAdicional, _
@@ -274,11 +275,11 @@ Public Class R01
                                                     Util.Texto.LimparTexto(DataInstalacaoSB), _
                                                     Util.Texto.LimparTexto(HorarioInstalacaoSB), _
                                                     NumeroSequencialEcf, _
-                                                    If(Util.Texto.LimparTexto(CnpjUsuario), "").PadLeft(14, "0"c), _
+                                                    Util.Texto.LimparTexto(CnpjUsuario).PadLeft(14, "0"c), _
                                                     Util.Texto.LimparTexto(InscricaoEstadualUsuario), _
-                                                    If(Util.Texto.LimparTexto(CnpjDesenvolvedora), "").PadLeft(14, "0"c), _
+                                                    Util.Texto.LimparTexto(CnpjDesenvolvedora).PadLeft(14, "0"c), _
                                                     Util.Texto.LimparTexto(InscricaoEstadualDesenvolvedora), _
-                                                    If(Util.Texto.LimparTexto(InscricaoMunicipalDesenvolvedora), "").PadLeft(14, "0"c), _
+                                                    Util.Texto.LimparTexto(InscricaoMunicipalDesenvolvedora).PadLeft(14, "0"c), _
                                                     DenominacaoEmpresaDesenvolvedora, _
                                                     NomePafEcf, _
                                                     VersaoPafEcf, _
