@@ -32,6 +32,7 @@ Partial Class FRM_Escolhe_Tabelas
     'Não o modifique usando o editor de códigos.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Escolhe_Tabelas))
         Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl()
         Me.GridControlLojas = New DevExpress.XtraGrid.GridControl()
@@ -48,7 +49,6 @@ Partial Class FRM_Escolhe_Tabelas
         Me.btnMenuMarcarTodos = New DevExpress.XtraBars.BarButtonItem()
         Me.btnMenuDesmarcaTodas = New DevExpress.XtraBars.BarButtonItem()
         Me.btnFim = New DevExpress.XtraBars.BarButtonItem()
-        Me.components = New System.ComponentModel.Container()
         Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
         Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
         Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)

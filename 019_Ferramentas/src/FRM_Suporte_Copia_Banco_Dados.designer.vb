@@ -43,6 +43,7 @@ Partial Class FRM_Suporte_Copia_Banco_Dados
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Suporte_Copia_Banco_Dados))
         Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
@@ -52,7 +53,6 @@ Partial Class FRM_Suporte_Copia_Banco_Dados
         Me.CheckedListBox1 = New System.Windows.Forms.CheckedListBox()
         Me.btCancelar = New DevExpress.XtraEditors.SimpleButton()
         Me.lblCancelando = New System.Windows.Forms.Label()
-        Me.components = New System.ComponentModel.Container()
         Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
         Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
         Me.barMenu = New DevExpress.XtraBars.Bar()
