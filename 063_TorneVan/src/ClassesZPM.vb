@@ -1642,7 +1642,7 @@ AbreADM:
                 Linha = ""
                 While Linha IsNot Nothing
                     ContLinha = 1
-                    ' Unlike the other block readers in this module, only end of file (Is Nothing)
+                    ' As in the other block readers in this module, only end of file (Is Nothing)
                     ' ends a block here. Blank lines are printed and do not stop the report.
                     Do Until ContLinha > 10
                         Dim Texto As String = sr2.ReadLine()
