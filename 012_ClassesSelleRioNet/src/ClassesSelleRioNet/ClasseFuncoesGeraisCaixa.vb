@@ -317,23 +317,20 @@ Partial Public Class ClasseFuncoesGerais
                     Exit Function
                 End If
 
-                If Not CopyBackupBasesSQL(PathFuncao, caminhosDB) Then
+                Dim copiado As Boolean = CopyBackupBasesSQL(PathFuncao, caminhosDB)
+                If Not copiado Then
                     MsgBox("Erro ao tentar copiar banco (" & NomeBase & ") ! ", MsgBoxStyle.Critical + MsgBoxStyle.ApplicationModal, Configuracoes.Config.paf_nome)
-                    If Not DBUtil.AtacharSQL(NomeBase, caminhosDB.Tables(0).Rows(0)("FILENAME").ToString().Trim(), caminhosDB.Tables(0).Rows(1)("FILENAME").ToString().Trim()) Then
-                        MsgBox("Erro ao tentar atachar banco !", MsgBoxStyle.Critical + MsgBoxStyle.ApplicationModal, Configuracoes.Config.paf_nome)
-                    End If
-                    Exit Function
                 End If
 
 
                 ' Rows(0) is the data file and Rows(1) the log, because of the FILEID order in
                 ' GetPathFileNameDB. The base is reattached from its original paths, since the
-                ' copy leaves the files in place.
+                ' copy leaves the files in place, also when the copy failed.
                 If Not DBUtil.AtacharSQL(NomeBase, caminhosDB.Tables(0).Rows(0)("FILENAME").ToString().Trim(), caminhosDB.Tables(0).Rows(1)("FILENAME").ToString().Trim()) Then
                     MsgBox("Erro ao tentar atachar banco !", MsgBoxStyle.Critical + MsgBoxStyle.ApplicationModal, Configuracoes.Config.paf_nome)
                     Exit Function
                 End If
-                GerarBackupBD = True
+                GerarBackupBD = copiado
             End If
 
         End Using
