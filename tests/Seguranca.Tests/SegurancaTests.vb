@@ -83,16 +83,10 @@ Public Class SegurancaTests
             Assert.Contains("Mensagem: Falha ao ler o ECF;", texto)
             Assert.Contains("Objeto: SegurancaTests;", texto)
             Assert.Contains("Adicional: Caixa 1;", texto)
-        End Using
-    End Sub
 
-    <Fact>
-    Public Sub LogDeErroComExcecaoNaoLancada()
-        Using t As New PastaMs()
-            Dim log As String = Path.Combine(t.Pasta, "C:/Ms/MisterChefNet/MChefErr.log")
-            t.Ini("[Geral]", "GravaLogErro=1")
+            ' an exception that was never thrown (no stack trace) is logged as well
             Call New claErro().GravaLogErro(New InvalidOperationException("Gaveta sem resposta"), Me, "Caixa 1")
-            Dim texto As String = IO.File.ReadAllText(log)
+            texto = IO.File.ReadAllText(log)
             Assert.Contains("Mensagem: Gaveta sem resposta;", texto)
             Assert.Contains("Adicional: Caixa 1;", texto)
         End Using
