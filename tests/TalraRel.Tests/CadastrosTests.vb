@@ -200,9 +200,10 @@ Public Class CadastrosTests
 
     ''' <summary>
     ''' Opens a register through its menu opener, starts a new record with F3 (unless an empty list
-    ''' opened it in insert mode), types the fields and saves with F3 again; returns the messages.
+    ''' opened it in insert mode), types the fields and saves with F3 again, then takes the steps
+    ''' given for after the save; returns the messages.
     ''' </summary>
-    Private Shared Function Novo(Of F As Form)(ByVal abrir As Action, ByVal modo As String, ByVal campos As IDictionary(Of String, String)) As List(Of String)
+    Private Shared Function Novo(Of F As Form)(ByVal abrir As Action, ByVal modo As String, ByVal campos As IDictionary(Of String, String), Optional ByVal depois As Action(Of F) = Nothing) As List(Of String)
         Return Tela.Abre(Of F)(abrir,
             Sub(t)
                 If Not CBool(Tela.Membro(t, modo)) Then Tela.Clica(t, "btnMenuNovo")
@@ -210,6 +211,7 @@ Public Class CadastrosTests
                     CType(Tela.Membro(t, campo.Key), Control).Text = campo.Value
                 Next
                 Tela.Clica(t, "btnMenuNovo")
+                depois?.Invoke(t)
             End Sub)
     End Function
 
@@ -346,12 +348,9 @@ Public Class CadastrosTests
     <Fact>
     Public Sub RegiaoNovaAlteradaAposGravar()
         Tela.Respostas("Deseja cadastrar mais fichas") = 1
-        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Regiao)(Sub() FuncoesDados.TelaCadastroRegiao(False, False),
+        Dim mensagens = Novo(Of FRM_Cadastro_Regiao)(Sub() FuncoesDados.TelaCadastroRegiao(False, False), "VariavelGravacao",
+            New Dictionary(Of String, String) From {{"txtNome", "TESTE I27 REGIAO"}, {"txtDesc", "ZONA NORTE"}},
             Sub(t)
-                If Not CBool(Tela.Membro(t, "VariavelGravacao")) Then Tela.Clica(t, "btnMenuNovo")
-                CType(Tela.Membro(t, "txtNome"), Control).Text = "TESTE I27 REGIAO"
-                CType(Tela.Membro(t, "txtDesc"), Control).Text = "ZONA NORTE"
-                Tela.Clica(t, "btnMenuNovo")
                 CType(Tela.Membro(t, "txtDesc"), Control).Text = "ZONA SUL"
                 Tela.Clica(t, "btnMenuGravar")
             End Sub)
@@ -472,15 +471,9 @@ Public Class CadastrosTests
     Public Sub PlanoDeContasNovoMostradoAposGravar()
         Dim codigo As String = Nothing
         Tela.Respostas("Deseja cadastrar mais fichas") = 1
-        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Plano_Contas)(Sub() FuncoesDados.TelaCadastroPlanoContas(False, False),
-            Sub(t)
-                If Not CBool(Tela.Membro(t, "ComGravacao")) Then Tela.Clica(t, "btnMenuNovo")
-                For Each campo In New Dictionary(Of String, String) From {{"txtNomePlano", "TESTE I27 ALUGUEL"}, {"txt1ou2", "1"}, {"txtEsperado", "1500"}}
-                    CType(Tela.Membro(t, campo.Key), Control).Text = campo.Value
-                Next
-                Tela.Clica(t, "btnMenuNovo")
-                codigo = CType(Tela.Membro(t, "lblCodigoConta"), Control).Text
-            End Sub)
+        Dim mensagens = Novo(Of FRM_Cadastro_Plano_Contas)(Sub() FuncoesDados.TelaCadastroPlanoContas(False, False), "ComGravacao",
+            New Dictionary(Of String, String) From {{"txtNomePlano", "TESTE I27 ALUGUEL"}, {"txt1ou2", "1"}, {"txtEsperado", "1500"}},
+            Sub(t) codigo = CType(Tela.Membro(t, "lblCodigoConta"), Control).Text)
         Assert.True(Not mensagens.Any(Function(m) m.Contains("branco") OrElse m.Contains("Comando")), String.Join(" / ", mensagens))
         Assert.Equal(CStr(Ambiente.Consulta("SELECT [Código Conta] FROM [Plano de Contas] WHERE [Nome Conta] = 'TESTE I27 ALUGUEL'").Rows(0)(0)), codigo)
     End Sub
