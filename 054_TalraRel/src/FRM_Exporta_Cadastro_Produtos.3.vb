@@ -57,6 +57,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
         CopyProduto = False
         Dim nreg, k As Integer
         Dim strSQL, campos, strvalues As String
+        Dim conSQL As SqlClient.SqlConnection = Nothing, reader As SqlClient.SqlDataReader = Nothing, conOledb As OleDbConnection = Nothing
         Try
             lblAguarde.Text = "Copiando Produtos Loja " & arqLoja
             FrmEvento()
@@ -74,17 +75,16 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             strSQL = PreparaSelect("Estoque", arqLoja)
 
             Dim Comando As SqlClient.SqlCommand
-            Dim conSQL As New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            conSQL = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             conSQL.Open()
 
             Comando = New SqlClient.SqlCommand(strSQL & " ORDER BY 1", conSQL)
-            Dim reader As SqlClient.SqlDataReader
             reader = Comando.ExecuteReader()
 
             ' Here arqName is placed directly between the provider and the remaining options, so
             ' it must hold the data source part of an OLE DB connection string, not a linked
             ' server name.
-            Dim conOledb As New OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
+            conOledb = New OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
 
             Dim ds_pedido As New DataSet
             ' Runs the same SELECT a second time only to get a row count for the progress bar.
@@ -175,6 +175,9 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             CopyProduto = True
 
         Catch ex As Exception
+            If conOledb IsNot Nothing Then conOledb.Close()
+            If reader IsNot Nothing Then reader.Close()
+            If conSQL IsNot Nothing Then conSQL.Close()
             MsgBox(ex.Message)
         End Try
     End Function
@@ -235,8 +238,8 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                         strSQL = "SELECT " & campos & " FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[ComboEstoque] "
                 End Select
 
-                ' The appended condition starts with AND, so it assumes the base query already
-                ' ends in a WHERE clause. Modo Preparo and Unidades are never filtered by date.
+                ' The appended condition starts with AND when the base query already has a
+                ' WHERE clause, otherwise with WHERE. Modo Preparo and Unidades are never filtered by date.
                 If tipoExportacao = FRM_Exporta_Cadastro_Produtos_Seleciona.TipoExportacao.Parcial And
                    strTabela <> "Modo Preparo" And
                    strTabela <> "Unidades" Then
@@ -246,7 +249,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                         ' Estoque.
                         strSQL = strSQL & " AND (ML.[DT_ULTIMA_ATUALIZACAO] "
                     Else
-                        strSQL = strSQL & " AND ([Data Atualização] "
+                        strSQL = strSQL & If(strSQL.Contains(" WHERE "), " AND", " WHERE") & " ([Data Atualização] "
                     End If
                     strSQL = strSQL & " >= (SELECT [Ultimo Envio] FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[Lojas] WHERE [Código Loja] = " & crtNumero(arqLoja) & ")"
                     ' When the store has no [Ultimo Envio] yet, the OR lets every row through, so
@@ -280,10 +283,11 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                 End If
             End If
 
-            ' On an error a message is shown and the function returns Nothing.
+            ' On an error a message is shown and the error is passed on to the caller.
             PreparaSelect = strSQL
         Catch ex As Exception
             MsgBox(ex.Message)
+            Throw
         End Try
     End Function
 
@@ -296,6 +300,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
         CopyComposicao = False
         Dim nreg, k As Integer
         Dim strSQL, campos, strvalues As String
+        Dim conSQL As SqlClient.SqlConnection = Nothing, reader As SqlClient.SqlDataReader = Nothing
         Try
             lblAguarde.Text = "Copiando Composições Loja " & arqLoja
             FrmEvento()
@@ -311,13 +316,12 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             strSQL = PreparaSelect("Composições", arqLoja)
 
             Dim Comando As SqlClient.SqlCommand
-            Dim conSQL As New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            conSQL = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             conSQL.Open()
 
             ' Rows are read in [Contador] order, so the Access table receives them in that
             ' sequence.
             Comando = New SqlClient.SqlCommand(strSQL & " ORDER BY [Contador]", conSQL)
-            Dim reader As SqlClient.SqlDataReader
             reader = Comando.ExecuteReader()
 
             Dim conOledb As New OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
@@ -397,6 +401,8 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             CopyComposicao = True
 
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
+            If conSQL IsNot Nothing Then conSQL.Close()
             MsgBox(ex.Message)
         End Try
     End Function
