@@ -12,6 +12,9 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
     ''' </summary>
     Private Function CopyEspecial(ByVal arqName As String, ByVal arqLoja As String) As Boolean
         Dim ok As Boolean = False
+        Dim cnx As SqlClient.SqlConnection = Nothing
+        Dim dr As SqlClient.SqlDataReader = Nothing
+        Dim cnxAccess As OleDb.OleDbConnection = Nothing
         Try
             lblAguarde.Text = "Copiando Adicionais Loja " & arqLoja
             FrmEvento()
@@ -24,13 +27,12 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                 End If
             End If
             Dim vsql As String = PreparaSelect("Adicionais", arqLoja)
-            Dim cnx As New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            cnx = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             cnx.Open()
             ' Rows are inserted into Access in Contador order.
             Dim cmd As New SqlClient.SqlCommand(vsql & " ORDER BY [Contador]", cnx)
-            Dim dr As SqlClient.SqlDataReader
             dr = cmd.ExecuteReader
-            Dim cnxAccess As New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & _
+            cnxAccess = New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & _
                                                         ";Persist Security Info=False")
             Dim ds As New DataSet
             ' The same query is run a second time into a DataSet only to count its rows for the
@@ -121,6 +123,9 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             End If
             ok = True
         Catch ex As Exception
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+            If cnx IsNot Nothing Then cnx.Close()
+            If cnxAccess IsNot Nothing Then cnxAccess.Close()
             MsgBox(ex.Message)
         End Try
         Return ok
@@ -131,6 +136,9 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
     ''' </summary>
     Private Function CopySubgrupo(ByVal arqName As String, ByVal arqLoja As String) As Boolean
         Dim ok As Boolean = False
+        Dim cnx As SqlClient.SqlConnection = Nothing
+        Dim dr As SqlClient.SqlDataReader = Nothing
+        Dim cnxAccess As OleDb.OleDbConnection = Nothing
         Try
             lblAguarde.Text = "Copiando Grupos e Subgrupos Loja " & arqLoja
             FrmEvento()
@@ -141,13 +149,12 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                 End If
             End If
             Dim vsql As String = PreparaSelect("Grupo Subgrupo", arqLoja)
-            Dim cnx As New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            cnx = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             cnx.Open()
             ' Inserts follow Código order.
             Dim cmd As New SqlClient.SqlCommand(vsql & " ORDER BY [Código]", cnx)
-            Dim dr As SqlClient.SqlDataReader
             dr = cmd.ExecuteReader
-            Dim cnxAccess As New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & _
+            cnxAccess = New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & _
                                                         ";Persist Security Info=False")
             Dim ds As New DataSet
             ds = ComCLS.RetornaDataSet(Config.ConexaoDadosLocal, vsql, False, True)
@@ -218,6 +225,9 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             End If
             ok = True
         Catch ex As Exception
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+            If cnx IsNot Nothing Then cnx.Close()
+            If cnxAccess IsNot Nothing Then cnxAccess.Close()
             MsgBox(ex.Message)
         End Try
         Return ok
@@ -228,6 +238,9 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
     ''' </summary>
     Private Function CopyModoPreparo(ByVal arqName As String, ByVal arqLoja As String) As Boolean
         Dim ok As Boolean = False
+        Dim cnx As SqlClient.SqlConnection = Nothing
+        Dim dr As SqlClient.SqlDataReader = Nothing
+        Dim cnxAccess As OleDb.OleDbConnection = Nothing
         Try
             lblAguarde.Text = "Copiando Modo Preparo Loja " & arqLoja
             FrmEvento()
@@ -238,14 +251,13 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                 End If
             End If
             Dim vsql As String = PreparaSelect("Modo Preparo", arqLoja)
-            Dim cnx As New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            cnx = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             cnx.Open()
             ' This select has no ORDER BY, so rows are inserted in the order the server returns
             ' them.
             Dim cmd As New SqlClient.SqlCommand(vsql, cnx)
-            Dim dr As SqlClient.SqlDataReader
             dr = cmd.ExecuteReader
-            Dim cnxAccess As New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & _
+            cnxAccess = New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & _
                                                         ";Persist Security Info=False")
             Dim ds As New DataSet
             ds = ComCLS.RetornaDataSet(Config.ConexaoDadosLocal, vsql, False, True)
@@ -316,6 +328,9 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             End If
             ok = True
         Catch ex As Exception
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+            If cnx IsNot Nothing Then cnx.Close()
+            If cnxAccess IsNot Nothing Then cnxAccess.Close()
             MsgBox(ex.Message)
         End Try
         Return ok
@@ -327,6 +342,9 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
     ''' </summary>
     Private Function CopyUnidade(ByVal arqName As String, ByVal arqLoja As String) As Boolean
         Dim ok As Boolean = False
+        Dim cnx As SqlClient.SqlConnection = Nothing
+        Dim dr As SqlClient.SqlDataReader = Nothing
+        Dim cnxAccess As OleDb.OleDbConnection = Nothing
         Try
             lblAguarde.Text = "Copiando Unidades Loja " & arqLoja
             FrmEvento()
@@ -340,13 +358,12 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             ' The same cps feeds both the SELECT and the INSERT, so the value order always matches
             ' the column order.
             Dim cps As String = con.GetCampos("Unidades", String.Empty)
-            Dim cnx As New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            cnx = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             cnx.Open()
             ' The table is named with the server and database from Config as its four-part prefix.
             Dim cmd As New SqlClient.SqlCommand("SELECT " & cps & " FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[Unidades] ", cnx)
-            Dim dr As SqlClient.SqlDataReader
             dr = cmd.ExecuteReader
-            Dim cnxAccess As New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & _
+            cnxAccess = New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & _
                                                         ";Persist Security Info=False")
             Dim ds As New DataSet
             ' This count uses SELECT * while the reader uses cps. Both read the whole table, so
@@ -417,6 +434,9 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             End If
             ok = True
         Catch ex As Exception
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+            If cnx IsNot Nothing Then cnx.Close()
+            If cnxAccess IsNot Nothing Then cnxAccess.Close()
             MsgBox(ex.Message)
         End Try
         Return ok
