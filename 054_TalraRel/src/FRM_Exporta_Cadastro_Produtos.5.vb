@@ -40,7 +40,12 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                         campos = con.GetCampos(tb, "")
                         Dim cnE As New SqlConnection(Config.ConexaoDadosLocal)
                         Dim cmdE As SqlCommand
+                        Dim r As SqlDataReader = Nothing
+                        ' arqName is placed as a whole segment of the connection string, so it
+                        ' must carry its own key, such as the Data Source of the local file.
+                        Dim cn As New OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
 
+                        Try
                         cnE.Open()
 
                         ' arqLoja is concatenated without quotes, so it must be numeric text.
@@ -49,14 +54,10 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                             Config.BancoDados & "].dbo.[" & _
                             tb & "] WHERE CodigoLoja = " & arqLoja, cnE)
 
-                        Dim r As SqlDataReader
                         r = cmdE.ExecuteReader
 
                         Dim Sqlins As String
                         Dim SQL As String
-                        ' arqName is placed as a whole segment of the connection string, so it
-                        ' must carry its own key, such as the Data Source of the local file.
-                        Dim cn As New OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
                         Dim dsOrigem As New DataSet
                         ' This second read of the same rows only supplies the row count for the
                         ' progress bar.
@@ -132,8 +133,11 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                         Catch ex As Exception
                         End Try
 
-                        If Not r.IsClosed Then r.Close()
+                        Finally
+                        If r IsNot Nothing AndAlso Not r.IsClosed Then r.Close()
                         If cnE.State = ConnectionState.Open Then cnE.Close()
+                        If cn.State = ConnectionState.Open Then cn.Close()
+                        End Try
                     End If
                 End If
             Next
@@ -174,7 +178,10 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                         campos = con.GetCampos(tb, "")
                         Dim cnE As New SqlConnection(Config.ConexaoDadosLocal)
                         Dim cmdE As SqlCommand
+                        Dim r As SqlDataReader = Nothing
+                        Dim cn As New OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
 
+                        Try
                         cnE.Open()
 
                         cmdE = New SqlCommand("SELECT " & campos & " FROM [" & _
@@ -182,12 +189,10 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                             Config.BancoDados & "].dbo.[" & _
                             tb & "] WHERE CodigoLoja = " & arqLoja, cnE)
 
-                        Dim r As SqlDataReader
                         r = cmdE.ExecuteReader
 
                         Dim Sqlins As String
                         Dim SQL As String
-                        Dim cn As New OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
                         Dim dsOrigem As New DataSet
                         dsOrigem = ComCLS.RetornaDataSet(Config.ConexaoDadosLocal, "SELECT * FROM [" & _
                             Config.ServidorDados & "].[" & _
@@ -246,8 +251,11 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                         Catch ex As Exception
                         End Try
 
-                        If Not r.IsClosed Then r.Close()
+                        Finally
+                        If r IsNot Nothing AndAlso Not r.IsClosed Then r.Close()
                         If cnE.State = ConnectionState.Open Then cnE.Close()
+                        If cn.State = ConnectionState.Open Then cn.Close()
+                        End Try
                     End If
                 End If
             Next
@@ -416,6 +424,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             Dim ds As DataSet
             ' seleciona as informações
             ds = ComCLS.RetornaDataSet("", "Select * From [Modo Preparo] Where Loja=" & crtNumero(Loja), True, True)
+            retorno = True
 
             For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
                 ' The procedure takes product code, store and preparation text as positional
@@ -424,8 +433,8 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                     retorno = False
                 End If
             Next
-            retorno = True
         Catch ex As Exception
+            retorno = False
             MsgBox(ex.Message)
         End Try
         Return retorno
