@@ -180,7 +180,7 @@ saida:
 
     Private Function CopiaWS(ByVal Loja As String) As Boolean
 
-        Dim retorno As Boolean
+        Dim retorno As Boolean = False
 
         Try
 
@@ -214,7 +214,7 @@ saida:
             lblAguarde.Text = "Aguarde, Copiando Produtos loja (" & Loja & ") - WS..."
             FrmEvento()
 
-            CopiaProdutosWS(Loja)
+            retorno = CopiaProdutosWS(Loja)
 
           
         Catch ex As Exception
@@ -223,6 +223,8 @@ saida:
             ' Hides the label whether or not a step threw.
             lblAguarde.Visible = False
         End Try
+
+        Return retorno
 
     End Function
 
@@ -265,6 +267,9 @@ saida:
     Private Function CopyEstoqueFornecedores(ByVal arqName As String, ByVal arqLoja As String) As Boolean
 
         Dim Resultado As Boolean = False
+        Dim conLoja As SqlConnection = Nothing
+        Dim d_LojasSqlDataReader As SqlDataReader = Nothing
+        Dim conMDB As OleDb.OleDbConnection = Nothing
 
         Try
 
@@ -282,7 +287,7 @@ saida:
             End If
 
             Dim Campos As String
-            Dim conLoja As New SqlConnection(ConexaoDadosLocal)
+            conLoja = New SqlConnection(ConexaoDadosLocal)
             Dim Comando As String = String.Empty
             Dim ComandoMDB As String
 
@@ -296,12 +301,11 @@ saida:
             ' reachable from ConexaoDadosLocal as a linked server.
             Dim cmdLoja As New SqlCommand("SELECT " & Campos & " FROM [" & ServidorDados & "].[" & BancoDados & "].dbo.[EstoqueFornecedores] WHERE [CodigoLoja_FK] = " & crtNumero(arqLoja), conLoja)
 
-            Dim d_LojasSqlDataReader As SqlDataReader
             d_LojasSqlDataReader = cmdLoja.ExecuteReader()
 
             ' arqName is placed as its own connection-string segment, so it must already be a
             ' key=value pair naming the Access file.
-            Dim conMDB As New OleDb.OleDbConnection("Provider=" & ProviderMDB & ";" & arqName & ";Persist Security Info=False")
+            conMDB = New OleDb.OleDbConnection("Provider=" & ProviderMDB & ";" & arqName & ";Persist Security Info=False")
             Dim d_LojasDataSet As New DataSet
             Dim RecordsnoFiltro As Integer
             Dim RecordsAffected As Integer
@@ -395,6 +399,10 @@ saida:
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If d_LojasSqlDataReader IsNot Nothing AndAlso Not d_LojasSqlDataReader.IsClosed Then d_LojasSqlDataReader.Close()
+            If conLoja IsNot Nothing Then conLoja.Dispose()
+            If conMDB IsNot Nothing Then conMDB.Dispose()
         End Try
 
 saida:
