@@ -14,6 +14,9 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
     ''' </summary>
     Private Function CopyProdutoHappyHour(ByVal arqName As String, ByVal arqLoja As String) As Boolean
         Dim CopyOk As Boolean = False
+        Dim conSourceSql As SqlClient.SqlConnection = Nothing
+        Dim resSourceSql As SqlClient.SqlDataReader = Nothing
+        Dim conTargetMDB As OleDb.OleDbConnection = Nothing
 
         Try
 
@@ -39,7 +42,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
 
             Dim dFields As String
 
-            Dim conSourceSql As New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            conSourceSql = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             conSourceSql.Open()
 
             ' arqLoja goes into the WHERE unquoted, so it must be the store code as numeric text.
@@ -48,12 +51,11 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             Dim cmdSourceSql As New SqlClient.SqlCommand(SQLCONSULTA, conSourceSql)
 
 
-            Dim resSourceSql As SqlClient.SqlDataReader
 
             resSourceSql = cmdSourceSql.ExecuteReader
 
             ' instanciando os objetos para conexao
-            Dim conTargetMDB As New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
+            conTargetMDB = New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
             Dim cmdTargetMDB As OleDb.OleDbCommand
             Dim resTargetMDB As OleDb.OleDbDataReader
             Dim strSQLcmdTargetMDB As String
@@ -163,6 +165,10 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If resSourceSql IsNot Nothing AndAlso Not resSourceSql.IsClosed Then resSourceSql.Close()
+            If conSourceSql IsNot Nothing Then conSourceSql.Close()
+            If conTargetMDB IsNot Nothing Then conTargetMDB.Close()
         End Try
 
         Return CopyOk
@@ -174,6 +180,9 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
     ''' </summary>
     Private Function CopyEstoquePIS(ByVal arqName As String, ByVal arqLoja As String) As Boolean
         Dim CopyOk As Boolean = False
+        Dim conSourceSql As SqlClient.SqlConnection = Nothing
+        Dim resSourceSql As SqlClient.SqlDataReader = Nothing
+        Dim conTargetMDB As OleDb.OleDbConnection = Nothing
 
         Try
 
@@ -196,19 +205,18 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
 
             Dim dFields As String
 
-            Dim conSourceSql As New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            conSourceSql = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             conSourceSql.Open()
 
             Dim SQLCONSULTA As String = "SELECT " & nFields & " FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[EstoquePIS] WHERE [LOJA] = " & arqLoja
             Dim cmdSourceSql As New SqlClient.SqlCommand(SQLCONSULTA, conSourceSql)
 
 
-            Dim resSourceSql As SqlClient.SqlDataReader
 
             resSourceSql = cmdSourceSql.ExecuteReader
 
             ' instanciando os objetos para conexao
-            Dim conTargetMDB As New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
+            conTargetMDB = New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
             Dim cmdTargetMDB As OleDb.OleDbCommand
             Dim resTargetMDB As OleDb.OleDbDataReader
             Dim strSQLcmdTargetMDB As String
@@ -301,6 +309,10 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If resSourceSql IsNot Nothing AndAlso Not resSourceSql.IsClosed Then resSourceSql.Close()
+            If conSourceSql IsNot Nothing Then conSourceSql.Close()
+            If conTargetMDB IsNot Nothing Then conTargetMDB.Close()
         End Try
 
         Return CopyOk
@@ -312,6 +324,9 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
     ''' </summary>
     Private Function CopyEstoqueCOFINS(ByVal arqName As String, ByVal arqLoja As String) As Boolean
         Dim CopyOk As Boolean = False
+        Dim conSourceSql As SqlClient.SqlConnection = Nothing
+        Dim resSourceSql As SqlClient.SqlDataReader = Nothing
+        Dim conTargetMDB As OleDb.OleDbConnection = Nothing
 
         Try
 
@@ -334,19 +349,18 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
 
             Dim dFields As String
 
-            Dim conSourceSql As New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            conSourceSql = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             conSourceSql.Open()
 
             Dim SQLCONSULTA As String = "SELECT " & nFields & " FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[EstoqueCOFINS] WHERE [LOJA] = " & arqLoja
             Dim cmdSourceSql As New SqlClient.SqlCommand(SQLCONSULTA, conSourceSql)
 
 
-            Dim resSourceSql As SqlClient.SqlDataReader
 
             resSourceSql = cmdSourceSql.ExecuteReader
 
             ' instanciando os objetos para conexao
-            Dim conTargetMDB As New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
+            conTargetMDB = New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
             Dim cmdTargetMDB As OleDb.OleDbCommand
             Dim resTargetMDB As OleDb.OleDbDataReader
             Dim strSQLcmdTargetMDB As String
@@ -439,6 +453,10 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If resSourceSql IsNot Nothing AndAlso Not resSourceSql.IsClosed Then resSourceSql.Close()
+            If conSourceSql IsNot Nothing Then conSourceSql.Close()
+            If conTargetMDB IsNot Nothing Then conTargetMDB.Close()
         End Try
 
         Return CopyOk
@@ -450,6 +468,9 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
     ''' </summary>
     Private Function CopyEstoqueIPI(ByVal arqName As String, ByVal arqLoja As String) As Boolean
         Dim CopyOk As Boolean = False
+        Dim conSourceSql As SqlClient.SqlConnection = Nothing
+        Dim resSourceSql As SqlClient.SqlDataReader = Nothing
+        Dim conTargetMDB As OleDb.OleDbConnection = Nothing
 
         Try
 
@@ -472,19 +493,18 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
 
             Dim dFields As String
 
-            Dim conSourceSql As New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+            conSourceSql = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
             conSourceSql.Open()
 
             Dim SQLCONSULTA As String = "SELECT " & nFields & " FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[EstoqueIPI] WHERE [LOJA] = " & arqLoja
             Dim cmdSourceSql As New SqlClient.SqlCommand(SQLCONSULTA, conSourceSql)
 
 
-            Dim resSourceSql As SqlClient.SqlDataReader
 
             resSourceSql = cmdSourceSql.ExecuteReader
 
             ' instanciando os objetos para conexao
-            Dim conTargetMDB As New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
+            conTargetMDB = New OleDb.OleDbConnection("Provider=" & Config.ProviderMDB & ";" & arqName & ";Persist Security Info=False")
             Dim cmdTargetMDB As OleDb.OleDbCommand
             Dim resTargetMDB As OleDb.OleDbDataReader
             Dim strSQLcmdTargetMDB As String
@@ -577,6 +597,10 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If resSourceSql IsNot Nothing AndAlso Not resSourceSql.IsClosed Then resSourceSql.Close()
+            If conSourceSql IsNot Nothing Then conSourceSql.Close()
+            If conTargetMDB IsNot Nothing Then conTargetMDB.Close()
         End Try
 
         Return CopyOk
