@@ -7,10 +7,10 @@ Public Class FRM_Exporta_Cadastro_Produtos_Seleciona
         Nenhum = 99
     End Enum
     ''' <summary>
-    ''' Starts as Total; only the Fim button sets Nenhum, so a close that comes from a failed load
-    ''' leaves the caller reading Total.
+    ''' Starts as Nenhum; only a chosen row sets Parcial or Total, so a close without a choice
+    ''' leaves the caller reading Nenhum.
     ''' </summary>
-    Private _tipoExportacao As TipoExportacao = FRM_Exporta_Cadastro_Produtos_Seleciona.TipoExportacao.Total
+    Private _tipoExportacao As TipoExportacao = FRM_Exporta_Cadastro_Produtos_Seleciona.TipoExportacao.Nenhum
     Public ReadOnly Property TipoExportacaoEscolhida() As TipoExportacao
         Get
             Return _tipoExportacao
