@@ -207,11 +207,11 @@ Public Class FRM_Faturamento
                             ' rather than from the copy loaded before the invoice.
                             MeuPedido = MeuPedido.ConsultarPedido(MeuPedido.CodigoPedido, Convert.ToInt32(ConfigLoja), False, False, False)
                             For nCont As Integer = 0 To MeuPedido.NotasFiscais.Count - 1
-                                ' A separator is added for every note after the first, even for
-                                ' notes skipped by the type test. Notes Venda 10, Comodato 11,
-                                ' Venda 12 give "10,, 12" after Trim.
-                                If nCont > 0 Then Cupom &= ","
+                                ' A separator is added only before a kept note that follows
+                                ' another kept note. Notes Venda 10, Comodato 11, Venda 12 give
+                                ' "10, 12" after Trim.
                                 If CType(MeuPedido.NotasFiscais.Item(nCont), NotaFiscalPedido).TipoNota = TipoNota.Consignacao Or CType(MeuPedido.NotasFiscais.Item(nCont), NotaFiscalPedido).TipoNota = TipoNota.Venda Then
+                                    If Cupom <> "" Then Cupom &= ","
                                     Cupom &= " " & CType(MeuPedido.NotasFiscais.Item(nCont), NotaFiscalPedido).NumeroNF.ToString
 
                                 End If
@@ -241,6 +241,8 @@ Public Class FRM_Faturamento
 
                     '------------------------------------------------------------------------------------
                     If LimparAoCarregar = False Then
+                        AllowClose = True    ' permite sair pela rotina que está fechando
+                        Me.timer_Faturamento.Enabled = False
                         Me.DialogResult = Windows.Forms.DialogResult.OK
                         Me.Close()
                     End If
@@ -320,9 +322,7 @@ Public Class FRM_Faturamento
                 oPedido = oPedido.ConsultarPedido(Convert.ToInt32(lblNumPedido.Text), Convert.ToInt32(ConfigLoja), False, False, False)
 
                 PedidoFiscal = New PedidoFuncoesFiscais
-                ' The return note is issued before the pending-items check below, so the early
-                ' exit there happens after emission.
-                PedidoFuncoesFiscais.EmitirNFeDevolucao(oPedido, TipoNota.Comodato)
+                ' The return note is issued only after the pending-items check below passes.
 
                 '--- Verificando se existem itens a serem devolvidos...
                 sSQL = "SELECT id.DT_RETORNO" & vbCrLf
@@ -343,6 +343,8 @@ Public Class FRM_Faturamento
                     MsgBox("Não existem produtos a serem devolvidos!", MsgBoxStyle.Information, Config.paf_nome)
                     Exit Sub
                 End If
+
+                PedidoFuncoesFiscais.EmitirNFeDevolucao(oPedido, TipoNota.Comodato)
 
                 objIdentificadorItemPedido = New IdentificadorItemPedido
                 arrayIdents = objIdentificadorItemPedido.Consultar(Convert.ToInt32(lblNumPedido.Text), Convert.ToInt32(ConfigLoja))
@@ -860,7 +862,7 @@ Public Class FRM_Faturamento
                 ' keep theirs.
                 If oPedido.Status = StatusPedido.Liberado Then
                     '--- Retirando alguma identificação associada pelo item do pedido que tenha sido identificado antes de ser cancelada a operação...
-                    Dim sSQL As String = "EXEC [PEDIDOITEM_IDENTIFICADOR_DELETE] " & FuncoesDados.Formata_Texto_Dados(Me.txtInputDado.Text) & ", " & FuncoesDados.Formata_Texto_Dados(ConfigLoja.ToString)
+                    Dim sSQL As String = "EXEC [PEDIDOITEM_IDENTIFICADOR_DELETE] " & FuncoesDados.Formata_Texto_Dados(oPedido.CodigoPedido.ToString) & ", " & FuncoesDados.Formata_Texto_Dados(ConfigLoja.ToString)
                     ' If the delete fails, the form is not cleared and the order stays loaded.
                     If Not InserirAtualizaRegistro(ConexaoDados, sSQL, TemWEB) Then Exit Sub
                 End If
