@@ -15,6 +15,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
 
 
     Function finaliza(ByVal ComVZL As Boolean, Optional ByVal ModoBackGround As Boolean = False) As Boolean
+        Dim marcouEmUso As Boolean = False
         Try
             ' Stops while CampoLiveRuning reports True, before anything is written.
             If ComCLS.CampoLiveRuning(Config.ConexaoDados, Config_Tempo_Live, False) Then
@@ -24,6 +25,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
             If Not ComCLS.ProcessoCaixasEmUso(Config.ConexaoDados, Config.CaixaNumero, True, False) Then
                 Return False
             End If
+            marcouEmUso = True
             If Not Me.linhaVarre Then
                 Return False
             End If
@@ -365,11 +367,13 @@ ImpressaoAuditoriaErro:
                             MsgBox("Erro ao imprimir auditoria no ECF !", vbCritical, "ECF")
                             Return False
                         End If
-                        ' Unlike the closing report fallback, this prompt is shown even when
+                        ' As in the closing report fallback, this prompt is skipped when
                         ' ModoBackGround is True.
-                        If vbNo = MsgBox("Problemas com o ECF, deseja operar no modo emergencial e encaminhar a auditoria para uma impressora auxiliar ?", vbQuestion + vbYesNo, "ECF") Then
-                            MsgBox("Erro ao imprimir auditoria no ECF !", vbCritical, "ECF")
-                            Return False
+                        If Not ModoBackGround Then
+                            If vbNo = MsgBox("Problemas com o ECF, deseja operar no modo emergencial e encaminhar a auditoria para uma impressora auxiliar ?", vbQuestion + vbYesNo, "ECF") Then
+                                MsgBox("Erro ao imprimir auditoria no ECF !", vbCritical, "ECF")
+                                Return False
+                            End If
                         End If
                         Dim arquivo, NomePC, NumeroTxt, ArquivoPCCaixa As String
                         NomePC = Util.Computador.nome()
@@ -519,7 +523,9 @@ ImpressaoAuditoriaErro:
         Finally
             ' Runs on every exit, including the early returns. It releases the in-use mark set by
             ' ProcessoCaixasEmUso at the top and restores the menus and form state.
-            ComCLS.ProcessoCaixasEmUso(Config.ConexaoDados, Config.CaixaNumero, False, False)
+            If marcouEmUso Then
+                ComCLS.ProcessoCaixasEmUso(Config.ConexaoDados, Config.CaixaNumero, False, False)
+            End If
             lblMensagem.Visible = False
             pBar.Visible = False
             Me.Cursor = Cursors.Default
@@ -528,7 +534,7 @@ ImpressaoAuditoriaErro:
             btnMenuFim.Visibility = BarItemVisibility.Always
             If Not cboMenuPaf Is Nothing AndAlso cboMenuPaf.Visibility = BarItemVisibility.Never Then
                 cboMenuPaf.Visibility = BarItemVisibility.Always
-            ElseIf Config.MODO_SISTEMA = ModoSistema.Treinamento Then
+            ElseIf cboMenuPaf Is Nothing AndAlso Config.MODO_SISTEMA = ModoSistema.Treinamento Then
                 cboMenuPaf = menu.AddMenuPaf(barMenu, bmrMenu, 2, 1)
             End If
 
