@@ -158,7 +158,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
         Try
             Timer2.Enabled = False
             'fechamento tick
-            If ControleTeclado1.Tag = "Limpa Tudo" Then
+            If Convert.ToString(ControleTeclado1.Tag) = "Limpa Tudo" Then
                 If GridView2.RowCount > 0 Then
                     If MsgBox("Zerar os valores apurados?", MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo, Config.paf_nome) = MsgBoxResult.Yes Then
                         limpaTouch()
