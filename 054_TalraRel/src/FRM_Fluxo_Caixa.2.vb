@@ -144,8 +144,8 @@ Partial Public Class FRM_Fluxo_Caixa
             AddHandler link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim footer As New DevExpress.XtraPrinting.PageFooterArea
-            ' The printing system fills {0} with the page number and {1} with the page count.
-            footer.Content.Add("Página {0} of {1}")
+            ' The printing system fills [Page #] with the page number and [Pages #] with the page count.
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = BrickAlignment.Near
             Dim phf As New PageHeaderFooter(Nothing, footer)
 
@@ -174,6 +174,8 @@ Partial Public Class FRM_Fluxo_Caixa
             Else
                 link.ShowPreviewDialog()
             End If
+            link.Dispose()
+            ps.Dispose()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
         End Try
@@ -278,7 +280,8 @@ Partial Public Class FRM_Fluxo_Caixa
                 ' Every store row is tried, marked or not, using the same "Loja" plus store code
                 ' name that AdicionaColunasLojas gives the column. A failure on one store shows a
                 ' message and the loop goes on to the next.
-                GridView2.Columns.Remove(GridView2.Columns("Loja" & GridViewLojas.GetRowCellDisplayText(Indice, "Código Loja")))
+                Dim ColunaLoja As GridColumn = GridView2.Columns("Loja" & GridViewLojas.GetRowCellDisplayText(Indice, "Código Loja"))
+                If ColunaLoja IsNot Nothing Then GridView2.Columns.Remove(ColunaLoja)
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
@@ -417,7 +420,7 @@ Partial Public Class FRM_Fluxo_Caixa
                 If GridViewContas.GetRowCellDisplayText(ContadordeCompras, "Marcar") = "Checked" Then
                     ' Only accounts whose Marcar shows "Checked" are added. For example, balances
                     ' of 150.00 and -40.50 give 109.50. If a Saldo value cannot be added, the
-                    ' catch keeps the previous total on screen.
+                    ' catch reports the error and keeps the previous total on screen.
                     SaldoDevedor = SaldoDevedor + GridViewContas.GetRowCellValue(ContadordeCompras, "Saldo")
                 End If
             Next
@@ -425,7 +428,8 @@ Partial Public Class FRM_Fluxo_Caixa
             txtSaldo.Text = FormatNumber(SaldoDevedor, 2)
 
         Catch Ex As Exception
-
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(Ex.Message, True)
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(Ex.Message)
         Finally
 
         End Try
