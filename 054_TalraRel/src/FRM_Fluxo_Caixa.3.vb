@@ -91,7 +91,14 @@ Partial Public Class FRM_Fluxo_Caixa
 
             ' The local table is emptied first. Otherwise rows from an earlier run would be summed
             ' into this forecast.
-            LimparTabelaFluxo()
+            If Not LimparTabelaFluxo() Then
+                lblAguarde.Visible = False
+
+                Me.Cursor = Cursors.Default
+                Application.DoEvents()
+
+                Exit Function
+            End If
 
             DS = New DataSet
 
@@ -180,6 +187,7 @@ Partial Public Class FRM_Fluxo_Caixa
             cSql = cSql & " (Select sum(Saldo) from [Fluxo de Caixa] Where [Data]=F.[Data]) 'Saldo'"
             cSql = cSql & " from [Fluxo de Caixa] F"
             cSql = cSql & " Group by F.[Data]"
+            cSql = cSql & " Order by F.[Data]"
 
             Grava_Arquivo_Texto("c:\ms\dravedex\comando.txt", cSql)
 
@@ -221,6 +229,8 @@ Partial Public Class FRM_Fluxo_Caixa
 
             Filtrar = True
         Catch EX1 As Exception
+            lblAguarde.Visible = False
+            Me.Cursor = Cursors.Default
             MontaMsgErro(EX1.Message, True)
             MontaInsertErro(EX1.Message)
         End Try
@@ -350,7 +360,7 @@ Partial Public Class FRM_Fluxo_Caixa
         Try
             ImprimeFluxo(False, "Fluxo de Caixa")
         Catch ex As Exception
-
+            MontaMsgErro(ex.Message, True)
         End Try
     End Sub
 
@@ -364,6 +374,7 @@ Partial Public Class FRM_Fluxo_Caixa
             ExportaRelatoriosExcel(GridControl1, "C:\Ms\DraveDex\Relatorios\", "RelatoriosVendaProdutos.xls", "Arquivos Excel (*.xls)|*.xls")
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MontaMsgErro(ex.Message, True)
         End Try
 
 
@@ -378,6 +389,7 @@ Partial Public Class FRM_Fluxo_Caixa
             ExportaRelatoriosHTML(GridView2, "C:\Ms\DraveDex\Relatorios\", "RelatoriosVendaProdutos.html", "Arquivos Texto (*.html)|*.html")
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MontaMsgErro(ex.Message, True)
         End Try
 
     End Sub
@@ -391,6 +403,7 @@ Partial Public Class FRM_Fluxo_Caixa
             ExportaRelatoriosTXT(GridView2, "C:\Ms\DraveDex\Relatorios\", "RelatoriosVendaProdutos.txt", "Arquivos Texto (*.txt)|*.txt", "", True)
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MontaMsgErro(ex.Message, True)
         End Try
 
     End Sub
