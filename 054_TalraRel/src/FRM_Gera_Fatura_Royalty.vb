@@ -207,7 +207,7 @@ Public Class FRM_Gera_Fatura_Royalty
                 End If
 
                 If Not IsDBNull(row("RemessaGerada")) Then
-                    If Not (FuncoesDados.C_boolCampo(row("RemessaGerada"))) Then
+                    If FuncoesDados.C_boolCampo(row("RemessaGerada")) Then
                         MessageBox.Show("Já existe remessa gerada para faturas dentro desse período. Verifique! ", Config.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Return False
                     End If
