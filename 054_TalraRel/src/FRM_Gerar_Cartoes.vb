@@ -425,6 +425,10 @@ Public Class FRM_Gerar_Cartoes
                                                       "") Then
                         ' Cards handled before this one stay registered and sold.
                         ' CartaoSequenciaInsert in the caller is not reached.
+                        Try
+                            Conn.Close()
+                        Catch ex As Exception
+                        End Try
                         Return False
                     End If
                 End If
@@ -434,6 +438,10 @@ Public Class FRM_Gerar_Cartoes
                     ' Runs once, when the loop reaches the final card. It sits outside the blocked
                     ' check, so it runs even if the final card is blocked.
                     If Not ClassesMisterChefNet.ClasseFuncoesGerais.InserirAtualizaRegistro(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "Execute Gera_Cartoes_Encerra_Pedido " & ClassesMisterChefNet.Configuracoes.Config.TerminalNumero, False) Then
+                        Try
+                            Conn.Close()
+                        Catch ex As Exception
+                        End Try
                         Return False
                     End If
                 End If
@@ -792,10 +800,13 @@ Public Class FRM_Gerar_Cartoes
     End Sub
 
     ''' <summary>
-    ''' Looks up the promoter on every key release, so each keystroke queries the database.
+    ''' Looks up the promoter when Enter is released, so the whole code is typed before the query.
     ''' </summary>
     Private Sub txtPromoterCodigo_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPromoterCodigo.KeyUp
         Try
+            If e.KeyCode <> Keys.Enter Then
+                Exit Sub
+            End If
             Dim X As Boolean = SelecionaPromoterDigitado()
         Catch ex As Exception
         End Try
