@@ -143,9 +143,9 @@ Partial Public Class FRM_HappyHour
     Private Sub CalculoDesconto()
         If Me.txtPrecoDesconto.Text <> "" Then
             If Me.ckbPercentual.Checked Then
-                ' A 100 percent discount leaves the discounted price blank instead of showing
-                ' zero.
-                If Convert.ToDecimal(Me.txtPrecoDesconto.Text) = 100 Then
+                ' A discount of 100 percent or more leaves the discounted price blank instead of
+                ' showing zero or a negative price.
+                If ComCLS.C_decCampo(Me.txtPrecoDesconto.Text) >= 100 Then
                     Me.txtPrecoComDesconto.Text = ""
                 Else
                     ' For example, a sale price of 20,00 with a 15 percent discount gives 20 - (20
@@ -193,7 +193,7 @@ Partial Public Class FRM_HappyHour
 
     Private Function BuscaPrecoVenda(ByVal CodigoProduto As String) As String
 
-        Dim strPreco As String = False
+        Dim strPreco As String = ""
 
         Try
             If Not ComCLS.ProcuraCampos("Código Produto", "Nome Produto", "Grupo", "Subgrupo", "Fornecedor", "Unidade", "Preço Venda", "Dividido por", "", "", _
@@ -201,9 +201,9 @@ Partial Public Class FRM_HappyHour
                        "Execute Produto_Seleciona_Dados " & crtNumero(CodigoProduto) & "," & crtNumero(ClasseFuncoesGerais.ConfigLoja),
                     Configuracoes.Config.TemWEB) Then
                 MsgBox("Produto não encontrado !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
+            Else
+                strPreco = ComCLS.Retorno7.FormataPreco
             End If
-
-            strPreco = ComCLS.Retorno7.FormataPreco
 
         Catch ex As Exception
             MsgBox((ex.Message))
@@ -304,9 +304,9 @@ Partial Public Class FRM_HappyHour
             ' This parse cannot fail on format, because the regex has already matched.
             Dim dataFim As DateTime = Convert.ToDateTime(Me.txtHoraFim.Text)
 
-            ' Only the hour parts are compared, so 18:30 to 18:10 passes while 19:00 to 18:59 is
+            ' The full times are compared, so 18:30 to 18:10 and 19:00 to 18:59 are both
             ' rejected.
-            If Me.txtHoraInicio.Text <> "" AndAlso dataFim.Hour < Convert.ToDateTime(Me.txtHoraInicio.Text).Hour Then
+            If Me.txtHoraInicio.Text <> "" AndAlso dataFim.TimeOfDay < Convert.ToDateTime(Me.txtHoraInicio.Text).TimeOfDay Then
                 MsgBox(" Hora Final não pode ser menor que a Hora Inicial", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
                 Me.txtHoraFim.Focus()
                 Return False
