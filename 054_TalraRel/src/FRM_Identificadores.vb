@@ -290,7 +290,7 @@ Public Class FRM_Identificadores
                 sql = "EXEC [dbo].[PRODUTO_NUMIDENT_INSERT] "
                 sql &= crtNumero(ClasseFuncoesGerais.ConfigLoja)
                 sql &= "," & crtNumero(txtCodProd.Text)
-                sql &= "," & crtTexto(txtCodIdentificador.Text)
+                sql &= "," & crtTexto(txtCodIdentificador.Text.Trim)
                 sql &= "," & crtTexto(Config.ConfigUsuarioNome)
 
                 If ClasseFuncoesGerais.InserirAtualizaRegistro(Config.ConexaoDados, sql, Config.TemWEB) = False Then
@@ -315,7 +315,7 @@ Public Class FRM_Identificadores
                 sql &= Formata_Texto_Dados(identID.ToString)
                 sql &= "," & Formata_Texto_Dados(status.ToString)
                 sql &= "," & Formata_Texto_Dados(Config.ConfigUsuarioNome.ToString)
-                sql &= "," & Formata_Texto_Dados(txtCodIdentificador.Text)
+                sql &= "," & Formata_Texto_Dados(txtCodIdentificador.Text.Trim)
 
                 If ClasseFuncoesGerais.InserirAtualizaRegistro(Config.ConexaoDados, sql, Config.TemWEB) = False Then
                     Exit Function
