@@ -219,7 +219,7 @@ Public Class FRM_Importa_Cadastro_Funcionario
             ' SELECT. The Access table must therefore have every one of these columns.
             Impfin = ComCLS.PreparaCamposInsert(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "Funcionários", False, False)
 
-            Dim _cn1 As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoMDB)
+            Using _cn1 As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoMDB)
             Dim _cmd As SqlClient.SqlCommand
             _cn1.Open()
 
@@ -263,6 +263,7 @@ Public Class FRM_Importa_Cadastro_Funcionario
                 _cn1.Close()
             Catch ex As Exception
             End Try
+            End Using
 
             ImportaFuncionarioSQL = True
 
@@ -297,7 +298,7 @@ Public Class FRM_Importa_Cadastro_Funcionario
 
             Impfin = ComCLS.PreparaCamposInsert(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "Funcionários Acesso", False, False)
 
-            Dim _cn1 As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoMDB)
+            Using _cn1 As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoMDB)
             Dim _cmd As SqlClient.SqlCommand
             _cn1.Open()
 
@@ -331,6 +332,7 @@ Public Class FRM_Importa_Cadastro_Funcionario
                 _cn1.Close()
             Catch ex As Exception
             End Try
+            End Using
 
             ImportaAcessoSQL = True
 
@@ -364,7 +366,7 @@ Public Class FRM_Importa_Cadastro_Funcionario
             ' central table.
             Impfin = " loja, usuario "
 
-            Dim _cn1 As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoMDB)
+            Using _cn1 As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoMDB)
             Dim _cmd As SqlClient.SqlCommand
             _cn1.Open()
 
@@ -401,6 +403,7 @@ Public Class FRM_Importa_Cadastro_Funcionario
                 _cn1.Close()
             Catch ex As Exception
             End Try
+            End Using
 
             ImportaLojaUsuarioSQL = True
 
