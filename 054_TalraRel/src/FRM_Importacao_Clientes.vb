@@ -163,6 +163,7 @@ Public Class FRM_Importacao_Clientes
 
     Public Function CopiaClienteSQL(ByVal Tabela As String, ByVal ServidorAccess As String, ByVal SelecaoWhere As String, ByVal Arquivo As String) As Boolean
         Dim blnRet As Boolean = False
+        Dim cn As Data.SqlClient.SqlConnection = Nothing
 
         Try
 
@@ -189,7 +190,7 @@ Public Class FRM_Importacao_Clientes
 
             strSQLCampos = FuncoesDados.ComCLS.PreparaCamposInsert(ClassesDraveDex.Configuracoes.Config.ConexaoDados, "Clientes", False, False)
 
-            Dim cn As New Data.SqlClient.SqlConnection(ClassesDraveDex.Configuracoes.Config.ConexaoMDB)
+            cn = New Data.SqlClient.SqlConnection(ClassesDraveDex.Configuracoes.Config.ConexaoMDB)
             Dim cmSQL As Data.SqlClient.SqlCommand
             Dim cmSQL2 As Data.SqlClient.SqlCommand
 
@@ -413,6 +414,7 @@ Public Class FRM_Importacao_Clientes
             ClassesDraveDex.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClassesDraveDex.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         Finally
+            If cn IsNot Nothing Then cn.Close()
         End Try
 
         Return blnRet
@@ -421,6 +423,7 @@ Public Class FRM_Importacao_Clientes
 
     Public Function CopiaTimesFutebolSQL(ByVal Tabela As String, ByVal ServidorAccess As String, ByVal SelecaoWhere As String, ByVal Arquivo As String) As Boolean
         Dim blnRet As Boolean = False
+        Dim cn As Data.SqlClient.SqlConnection = Nothing
 
         Try
 
@@ -447,7 +450,7 @@ Public Class FRM_Importacao_Clientes
 
             strSQLCampos = FuncoesDados.ComCLS.PreparaCamposInsert(ClassesDraveDex.Configuracoes.Config.ConexaoDados, "TimesFutebol", False, False)
 
-            Dim cn As New Data.SqlClient.SqlConnection(ClassesDraveDex.Configuracoes.Config.ConexaoMDB)
+            cn = New Data.SqlClient.SqlConnection(ClassesDraveDex.Configuracoes.Config.ConexaoMDB)
             Dim cmSQL As Data.SqlClient.SqlCommand
             Dim cmSQL2 As Data.SqlClient.SqlCommand
 
@@ -519,6 +522,7 @@ Public Class FRM_Importacao_Clientes
             ClassesDraveDex.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClassesDraveDex.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         Finally
+            If cn IsNot Nothing Then cn.Close()
         End Try
 
         Return blnRet
