@@ -50,7 +50,7 @@ Public Class FRM_Importacao_OlhoNoImposto
             Dim oFT As New IntegracaoSocioTorcedor.FTP(cArqs, "FTP_USER", "FTP_PASSWORD")
             Dim s As List(Of String) = oFT.directoryListSimple("OlhoNoImposto").ToList
 
-            cVersao = s.Last
+            cVersao = s.LastOrDefault
 
             If String.IsNullOrEmpty(cVersao) Then
                 Throw New Exception("Não foi possível encontrar os arquivos no site.")
@@ -69,7 +69,7 @@ Public Class FRM_Importacao_OlhoNoImposto
 
             End If
 
-            If cVersao <= newVersao Then
+            If CompararVersao(cVersao, newVersao) <= 0 Then
                 MessageBox.Show(Me, "Alíquotas de impostos atualizados, validade até " + cData + ". Realizar atualização após esta data.", ClassesMisterChefNet.Configuracoes.Config.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Return
             End If
@@ -93,7 +93,7 @@ Public Class FRM_Importacao_OlhoNoImposto
 
             Dim _cSQL As String = File.ReadAllText(fullArq, System.Text.Encoding.GetEncoding("ISO-8859-1"))
 
-            Dim cn As New SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDadosLocal)
+            Using cn As New SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDadosLocal)
 
             Dim serverConnection As New ServerConnection(cn)
 
@@ -101,6 +101,8 @@ Public Class FRM_Importacao_OlhoNoImposto
 
             Dim server As New Server(serverConnection)
             server.ConnectionContext.ExecuteNonQuery(_cSQL)
+
+            End Using
 
             lblProgresso.Text = "Aguarde, Apagando Arquivos Temporários..."
 
@@ -119,5 +121,23 @@ Public Class FRM_Importacao_OlhoNoImposto
         End Try
 
     End Sub
+
+    Private Function CompararVersao(ByVal a As String, ByVal b As String) As Integer
+        Dim pa() As String = a.Split("."c)
+        Dim pb() As String = b.Split("."c)
+        For i As Integer = 0 To Math.Max(pa.Length, pb.Length) - 1
+            Dim x As String = If(i < pa.Length, pa(i), "")
+            Dim y As String = If(i < pb.Length, pb(i), "")
+            Dim nx, ny As Integer
+            Dim r As Integer
+            If Integer.TryParse(x, nx) AndAlso Integer.TryParse(y, ny) Then
+                r = nx.CompareTo(ny)
+            Else
+                r = String.Compare(x, y, StringComparison.Ordinal)
+            End If
+            If r <> 0 Then Return r
+        Next
+        Return 0
+    End Function
 
 End Class
