@@ -146,7 +146,7 @@ Public Class FRM_Importacao_Produtos
 
             Next
 
-            If ImportarUltDataRegistro = True Then EnviaDataAtualizacao()
+            If ImportarUltDataRegistro = True AndAlso EnviaDataAtualizacao() = False Then Result = False
             If Result = True Then
                 MsgBox("Importação concluída com sucesso !", MsgBoxStyle.Information, "CallaZa.net")
             End If
@@ -214,7 +214,7 @@ Public Class FRM_Importacao_Produtos
 
             Return True
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
         Return Nothing
@@ -346,9 +346,10 @@ Public Class FRM_Importacao_Produtos
                 End Try
             Next
 
+            If apenasLocal = False Then
             i = 0
 
-            Dim dt As DataTable = conRemoto.GetDataTable("SELECT * FROM [" & ClassesDraveDex.Configuracoes.Config.BancoDadosLocal & "].dbo.[Estoque] WHERE [Loja] = " & CLng(ds.Tables(0).Rows(i)("Loja")).ToString)
+            Dim dt As DataTable = conRemoto.GetDataTable("SELECT * FROM [" & ClassesDraveDex.Configuracoes.Config.BancoDados & "].dbo.[Estoque] WHERE [Loja] = " & CLng(ds.Tables(0).Rows(i)("Loja")).ToString)
             Dim pk2(1) As DataColumn
             pk2(0) = dt.Columns("Código Produto")
             pk2(1) = dt.Columns("Loja")
@@ -367,6 +368,7 @@ Public Class FRM_Importacao_Produtos
                 Catch ex As Exception
                 End Try
             Next
+            End If
 
 
             StringToAccess = "ALTER TABLE [ESTOQUE] ENABLE TRIGGER ALL"
@@ -378,6 +380,8 @@ Public Class FRM_Importacao_Produtos
             Result = True
         Catch ex As Exception
             FuncoesDados.ComCLS.cErro.GravaLogErro(ex, Me, "", True)
+            conLocal.ExecutaComando("ALTER TABLE [ESTOQUE] ENABLE TRIGGER ALL")
+            conRemoto.ExecutaComando("ALTER TABLE [ESTOQUE] ENABLE TRIGGER ALL")
         End Try
 
         Return Result
@@ -1067,7 +1071,7 @@ Public Class FRM_Importacao_Produtos
                     StringToAccess = "SET XACT_ABORT OFF "
                     If Not conRemoto.ExecutaComando(StringToAccess) Then Throw New Exception("Não foi possível completar a importação")
                 End If
-                StringToAccess = "SET XACT_ABORT ON "
+                StringToAccess = "SET XACT_ABORT OFF "
                 If Not conLocal.ExecutaComando(StringToAccess) Then Throw New Exception("Não foi possível completar a importação")
 
                 Try
