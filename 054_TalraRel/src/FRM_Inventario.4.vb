@@ -184,6 +184,7 @@ Partial Public Class FRM_Inventario
             ' count.
             cboEstoque.Enabled = False
             cboMotivoInventario.Enabled = False
+            ProdutoADD = True
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
@@ -444,10 +445,11 @@ Partial Public Class FRM_Inventario
     ''' </summary>
     Private Sub CalculaLinha(ByVal Linha As Integer)
         Try
+            ' Commits the pending edit so the calculation reads the value being typed.
+            GridView2.PostEditor()
             GridView2.SetRowCellValue(Linha, "Diferença", CDbl2(GridView2.GetRowCellValue(Linha, "Quantidade Contada")) - CDbl2(GridView2.GetRowCellValue(Linha, "Quantidade Atual")))
             GridView2.SetRowCellValue(Linha, "Valor", CDbl2(GridView2.GetRowCellValue(Linha, "Diferença")) * CDbl2(GridView2.GetRowCellValue(Linha, "Preço Unitário")))
-            ' Commits the pending edit and the focused row to the bound table.
-            GridView2.PostEditor()
+            ' Commits the focused row to the bound table.
             GridView2.UpdateCurrentRow()
         Catch ex As Exception
         End Try
