@@ -46,8 +46,8 @@ Partial Public Class FRM_Inventario
             SQL += "I.[Código Estoque] "
             SQL += "FROM "
             SQL += "[Inventario Pendente] I "
-            SQL += "INNER JOIN [Estoque] E On E.[CÓDIGO PRODUTO] = I.[CÓDIGO PRODUTO]"
-            SQL += "Where "
+            SQL += "INNER JOIN [Estoque] E On E.[CÓDIGO PRODUTO] = I.[CÓDIGO PRODUTO] "
+            SQL += "Where E.[Periodicidade Inventario] = '" & Replace(Periodo, "'", "''") & "'"
             Dim DS As DataSet = ComCLS.RetornaDataSet(Config.ConexaoDados, SQL, Config.TemWEB, True)
             ' An empty result stops here, before the grid is bound or the motive and stock fields
             ' are touched.
