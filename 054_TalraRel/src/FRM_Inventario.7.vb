@@ -18,6 +18,7 @@ Partial Public Class FRM_Inventario
     ''' "INVENTARIO" layout for the export and then back to "CONTAGEM".
     ''' </summary>
     Private Sub btnMenuExportarHtml_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportarHtml.ItemClick
+        Dim Contador As Boolean = False
         Try
             ' An empty grid stops here, before any layout change, so there is nothing to switch
             ' back.
@@ -28,7 +29,7 @@ Partial Public Class FRM_Inventario
 
             ' True only while the "INVENTARIO" layout is applied. It tells the step after the
             ' export whether to switch back.
-            Dim Contador As Boolean = False
+            Contador = False
 
 
             ' "No" exports the grid as it is now. "Yes" exports it in the counting layout.
@@ -55,6 +56,10 @@ Partial Public Class FRM_Inventario
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation, Config.paf_nome)
+            If Contador = True Then
+                Dimensiona_Tela("CONTAGEM")
+            End If
         End Try
     End Sub
 
@@ -62,6 +67,7 @@ Partial Public Class FRM_Inventario
     ''' Same flow as the HTML export, but the grid is written to a text file.
     ''' </summary>
     Private Sub btnMenuExportarTXT_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportarTXT.ItemClick
+        Dim Contador As Boolean = False
         Try
             If GridView2.DataRowCount = 0 Then
                 MsgBox("Não há dados na lista para exportar !", vbExclamation, Config.paf_nome)
@@ -69,7 +75,7 @@ Partial Public Class FRM_Inventario
             End If
 
 
-            Dim Contador As Boolean = False
+            Contador = False
 
             If MsgBox("Deseja exportar o relatório para contagem de inventário? ", vbQuestion + vbYesNo, Config.paf_nome) = vbYes Then
                 If Dimensiona_Tela("INVENTARIO") = False Then
@@ -91,6 +97,10 @@ Partial Public Class FRM_Inventario
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation, Config.paf_nome)
+            If Contador = True Then
+                Dimensiona_Tela("CONTAGEM")
+            End If
         End Try
     End Sub
 
