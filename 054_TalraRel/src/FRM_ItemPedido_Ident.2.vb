@@ -36,7 +36,9 @@ Partial Public Class FRM_ItemPedido_Ident
 
         Try
 
-            CarregaGridProdutos()
+            If Not CarregaGridProdutos() Then
+                Return success
+            End If
 
             success = True
         Catch ex As Exception
@@ -200,12 +202,12 @@ Partial Public Class FRM_ItemPedido_Ident
 
     End Sub
 
-    Private Sub CarregaGridProdutos()
+    Private Function CarregaGridProdutos() As Boolean
         Try
 
             query = "EXEC [dbo].[PEDIDO_PRODUTOIDENT_SELECT] " & crtNumero(idPedido) & ", " & crtNumero(ClasseFuncoesGerais.ConfigLoja)
             If Not CarregaGrid(query, controlItens) Then
-                Exit Sub
+                Exit Function
             End If
 
             ' Keeps the picked item focused after a reload, so that IdentificadoresRestantes reads
@@ -215,10 +217,11 @@ Partial Public Class FRM_ItemPedido_Ident
                 gvItens.FocusedRowHandle = rowIDItens
             End If
 
+            Return True
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me)
         End Try
-    End Sub
+    End Function
 
     Private Sub gvBusca_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles gvBusca.DoubleClick
         Try
@@ -394,7 +397,7 @@ Partial Public Class FRM_ItemPedido_Ident
         End Try
     End Sub
 
-    Private Sub gvItens_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles gvItens.KeyDown
+    Private Sub gvItens_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles gvItens.KeyUp
         Try
 
             ' Runs on every key pressed in the items grid, not only keys that move the focus.
