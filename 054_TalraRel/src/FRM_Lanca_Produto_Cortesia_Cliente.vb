@@ -210,7 +210,7 @@ Public Class FRM_Lanca_Produto_Cortesia_Cliente
         Filtrar = False
         Try
             If Me.txtNomeProduto.Text = "" Then
-                MsgBox("Escolha um produto!", MsgBoxStyle.AbortRetryIgnore, Configuracoes.Config.paf_nome)
+                MsgBox("Escolha um produto!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
                 Exit Function
             End If
 
@@ -462,8 +462,8 @@ Public Class FRM_Lanca_Produto_Cortesia_Cliente
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
             ' Each row is a separate stored procedure call. If one fails, the loop stops, but the
-            ' rows before it are already saved and the list is kept. Confirming again posts those
-            ' rows a second time.
+            ' rows before it are already saved and are removed from the list. Confirming again
+            ' posts only the remaining rows.
             For i = 0 To Me.GridView2.DataRowCount - 1
                 SQLExecute = "Execute Produto_Cortesia_Cliente_Inserir "
                 ' The parameter order is client code, client store, product code, quantity,
@@ -480,19 +480,24 @@ Public Class FRM_Lanca_Produto_Cortesia_Cliente
                 SQLExecute = SQLExecute & "," & FuncoesDados.Formata_Texto_Dados(Configuracoes.Config.ConfigUsuarioNome)
 
                 If ClasseFuncoesGerais.InserirAtualizaRegistro(Configuracoes.Config.ConexaoDados, SQLExecute, False) = False Then
+                    Dim j As Integer
+                    For j = 1 To i
+                        Me.GridView2.DeleteRow(0)
+                    Next
                     FuncoesDados.MontaMsgBox("Erro ao lançar produto cortesia!", 3, Configuracoes.Config.paf_nome)
                     Exit Function
                 End If
             Next
 
             LimpaCampos()
+            DesbloqueiaMenus()
             FuncoesDados.LimpaeFoco(Me.txtCodigoProduto, False)
 
             Me.Cursor = System.Windows.Forms.Cursors.Default
 
             FuncoesDados.MontaMsgBox("Produtos lançados com sucesso!", 1, Configuracoes.Config.paf_nome)
 
-            InserirProdutosCortesia = False
+            InserirProdutosCortesia = True
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
