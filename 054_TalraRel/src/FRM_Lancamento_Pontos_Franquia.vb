@@ -640,7 +640,7 @@ Sair:
     ''' current caller passes Impresso False, so it always opens the preview.
     ''' </summary>
     Private Function PrintGridControl(ByVal Impresso As Boolean, ByVal Titulo As String) As Boolean
-        Dim _ReportLink As PrintableComponentLink
+        Dim _ReportLink As PrintableComponentLink = Nothing
         Dim Retorno As Boolean = False
 
         Try
@@ -660,8 +660,8 @@ Sair:
             AddHandler _ReportLink.CreateInnerPageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             ''---------
             Dim pageFooter As New PageFooterArea()
-            ' {0} is the current page number and {1} is the total number of pages.
-            pageFooter.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page number and [Pages #] is the total number of pages.
+            pageFooter.Content.Add("Página [Page #] of [Pages #]")
             pageFooter.LineAlignment = BrickAlignment.Near
             Dim pageHF As New PageHeaderFooter(Nothing, pageFooter)
 
@@ -696,6 +696,11 @@ Sair:
             GoTo Sair
         Finally
             Cursor.Current = Cursors.Default
+            If _ReportLink IsNot Nothing Then
+                RemoveHandler _ReportLink.CreateInnerPageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
+                If _ReportLink.PrintingSystem IsNot Nothing Then _ReportLink.PrintingSystem.Dispose()
+                _ReportLink.Dispose()
+            End If
         End Try
 Sair:
         Return Retorno
