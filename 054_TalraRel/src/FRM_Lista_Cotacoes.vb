@@ -377,7 +377,7 @@ Public Class FRM_Lista_Cotacoes
                 Exit Function
             End If
 
-            If blnCotacaoSimples Then
+            If Not blnCotacaoSimples Then
                 strSQL = "SELECT [Código Produto], [Nome Produto], [Unidade Compra], [Grupo], [Subgrupo] FROM [Cotação de Preços] WHERE [Código Cotação] = " & strCodigoCliente
             Else
                 strSQL = "SELECT [Código Fornecedor2] 'Loja', [Código Produto], [Nome Produto], [Unidade Compra], [Grupo], [Subgrupo] FROM [Cotação de Preços] WHERE [Código Cotação] = " & strCodigoCliente
@@ -392,6 +392,7 @@ Public Class FRM_Lista_Cotacoes
             End If
 
         Catch EX As Exception
+            ComCLS.cErro.GravaLogErro(EX, Me, "", True)
         End Try
 
     End Function
