@@ -585,7 +585,7 @@ Public Class FRM_Lista_de_Itens_Cadastrados
 
     Private Sub btRestaurar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btRestaurar.Click
         Try
-            If Not CarregaGrade(SelecaoSQL & IIf(TipoTela = "Endereco", "", ",''"), True) Then
+            If Not CarregaGrade(SelecaoSQL & IIf(TipoTela = "Bairro" Or TipoTela = "Endereco", "", ",''"), True) Then
                 txtBuscaRapida.Focus()
                 Exit Sub
             End If
@@ -739,7 +739,7 @@ Public Class FRM_Lista_de_Itens_Cadastrados
 
             ' Types not matched above open no screen but are still reloaded. Alerta is False so an
             ' empty result does not raise the message a second time.
-            If CarregaGrade(SelecaoSQL & IIf(TipoTela = "Endereco", "", ",''"), False) Then
+            If CarregaGrade(SelecaoSQL & IIf(TipoTela = "Bairro" Or TipoTela = "Endereco", "", ",''"), False) Then
                 Return True
             End If
 
