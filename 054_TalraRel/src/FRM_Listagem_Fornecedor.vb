@@ -145,6 +145,8 @@ Public Class FRM_Listagem_Fornecedor
 
     Private Function PrintRelatorioFRM() As Boolean
         Dim RetornoBol As Boolean = False
+        Dim SistemaImpressao As DevExpress.XtraPrinting.PrintingSystem = Nothing
+        Dim Relator As DevExpress.XtraPrinting.PrintableComponentLink = Nothing
         Try
             ' Exit Function returns False without building a document. The Finally block still
             ' resets the cursor.
@@ -155,7 +157,8 @@ Public Class FRM_Listagem_Fornecedor
 
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
-            Dim Relator As New DevExpress.XtraPrinting.PrintableComponentLink(New DevExpress.XtraPrinting.PrintingSystem)
+            SistemaImpressao = New DevExpress.XtraPrinting.PrintingSystem
+            Relator = New DevExpress.XtraPrinting.PrintableComponentLink(SistemaImpressao)
 
             Relator.Component = GridControl2
 
@@ -195,6 +198,8 @@ Public Class FRM_Listagem_Fornecedor
             MontaInsertErro(ex.Message)
         Finally
             Me.Cursor = Cursors.Default
+            If Relator IsNot Nothing Then Relator.Dispose()
+            If SistemaImpressao IsNot Nothing Then SistemaImpressao.Dispose()
         End Try
 
         Return RetornoBol
