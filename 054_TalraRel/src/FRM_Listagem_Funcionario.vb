@@ -289,7 +289,7 @@ Public Class FRM_Listagem_Funcionario
             pageFooterArea2.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim horzHeaderFooter2 As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea2)
             FuncoesDados.Figura = PictureBox1.Image
-            link1.PageHeaderFooter = CabecalhoRegistro
+            link1.PageHeaderFooter = horzHeaderFooter2
             link1.Margins.Bottom = 5
             link1.Margins.Top = 5
             link1.Margins.Right = 5
