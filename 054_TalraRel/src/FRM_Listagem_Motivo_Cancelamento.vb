@@ -272,7 +272,7 @@ Public Class FRM_Listagem_Motivo_Cancelamento
 
             ' Create rodape
             Dim PageFooterAreaInner As New DevExpress.XtraPrinting.PageFooterArea()
-            PageFooterAreaInner.Content.Add("Página {0} of {1}")
+            PageFooterAreaInner.Content.Add("Página [Page #] of [Pages #]")
 
             PageFooterAreaInner.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             ' The header slot is left as Nothing. Only the page footer is supplied here.
@@ -291,6 +291,9 @@ Public Class FRM_Listagem_Motivo_Cancelamento
 
             Link1.CreateDocument()
             Link1.ShowPreviewDialog()
+
+            Link1.Dispose()
+            PS.Dispose()
 
             PrintRelatorioFRM = True
 
