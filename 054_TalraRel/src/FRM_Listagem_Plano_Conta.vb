@@ -297,9 +297,9 @@ Public Class FRM_Listagem_Plano_Conta
             AddHandler newLink.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
             Dim footer As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is the current page number and {1} the total page count, for example "Página 3
+            ' [Page #] is the current page number and [Pages #] the total page count, for example "Página 3
             ' of 7".
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             ' The header slot is Nothing, so only the footer is added to the pages; the top area
@@ -322,6 +322,8 @@ Public Class FRM_Listagem_Plano_Conta
             newLink.CreateDocument()
             ' The preview is modal; printing and saving happen from inside it.
             newLink.ShowPreviewDialog()
+            newLink.PrintingSystem.Dispose()
+            newLink.Dispose()
 
             PrintRelatorioFRM = True
 
