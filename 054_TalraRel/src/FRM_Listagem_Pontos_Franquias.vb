@@ -298,7 +298,7 @@ Public Class FRM_Listagem_Pontos_Franquias
             AddHandler printableLink.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
             Dim footerarea As New PageFooterArea()
-            footerarea.Content.Add("Página {0} of {1}")
+            footerarea.Content.Add("Página [Page #] of [Pages #]")
             footerarea.LineAlignment = BrickAlignment.Near
 
             Dim head As PageHeaderFooter = New PageHeaderFooter(Nothing, footerarea)
