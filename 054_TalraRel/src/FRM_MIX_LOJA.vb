@@ -98,6 +98,8 @@ Public Class FRM_MIX_LOJA
                     End If
                     If Not IsDBNull(dr("ID_MIX")) Then
                         _idmix = CStr(dr("ID_MIX"))
+                    Else
+                        _idmix = String.Empty
                     End If
                 Else
                     MsgBox("Não existe modelo associado à loja informada. Necessário fazer o vínculo!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
@@ -172,6 +174,7 @@ Public Class FRM_MIX_LOJA
                 ' deletes target this mix by id.
                 _idmix = result.ToString
                 Me.CarregaMix()
+                Me.HabilitarMenu()
             End If
         Catch ex As Exception
             FuncoesDados.ComCLS.cErro.GravaLogErro(ex, Me, "Mix de Loja - InserirItem", False)
@@ -212,6 +215,7 @@ Public Class FRM_MIX_LOJA
             End If
             ' Reloads even when the delete failed, so the grid shows what the database now holds.
             Me.CarregaMix()
+            Me.HabilitarMenu()
         Catch ex As Exception
             FuncoesDados.ComCLS.cErro.GravaLogErro(ex, Me, "Mix de Loja - ExcluirItem", False)
             MontaMsgErro(ex.Message, True)
@@ -246,10 +250,16 @@ Public Class FRM_MIX_LOJA
         'tecla enter
         If e.KeyValue = Keys.Enter Then
             e.Handled = False
-            ' An empty box is ignored. Any other text goes through Convert.ToInt32 before
+            ' An empty box is ignored. Any other text must parse as an integer before
             ' CarregaLoja is called.
             If txtLoja.Text <> "" Then
-                Me.CarregaLoja(Convert.ToInt32(txtLoja.Text))
+                Dim codLoja As Integer
+                If Integer.TryParse(txtLoja.Text, codLoja) Then
+                    Me.CarregaLoja(codLoja)
+                Else
+                    MsgBox("Código não encontrado ou inexistente!", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
+                    txtLoja.Focus()
+                End If
             End If
         End If
     End Sub
