@@ -229,6 +229,7 @@ Public Class FRM_MIX_MODELO
                 MsgBox("Erro ao carregar o mix!", MsgBoxStyle.Critical, Config.paf_nome)
                 Exit Sub
             End If
+            HabilitarMenu()
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "Mix Modelo de Loja - CarregaMix", False)
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
@@ -321,6 +322,7 @@ Public Class FRM_MIX_MODELO
                 _idmix = frm.MixRetornado.ToString
                 CarregaMix()
             End If
+            frm.Dispose()
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "Mix Modelo de Loja - BbMenuAddProduto_ItemClick", False)
