@@ -81,7 +81,7 @@ Public Class FRM_Mala_Direta_Email
         End Try
     End Sub
 
-    Private Sub txtAssunto_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAssunto.KeyDown, txtAssunto.KeyDown, rdbNomeCompleto.KeyDown
+    Private Sub txtAssunto_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAssunto.KeyDown, txtAnexo.KeyDown, rdbNomeCompleto.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
                 ' Enter moves focus to the next control instead of adding a line.
