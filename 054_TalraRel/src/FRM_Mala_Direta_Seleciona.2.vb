@@ -181,7 +181,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
             If GridView2.RowCount = 0 Then
                 FuncoesDados.MontaMsgBox("Nenhum registro encontrado!", 1, Configuracoes.Config.paf_nome)
             Else
-                GridControl1.Focus()
+                GridControl2.Focus()
             End If
             MarcaDesmarca(True)
         Catch ex As Exception
@@ -204,11 +204,11 @@ Partial Public Class FRM_Mala_Direta_Seleciona
             If GridView2.GetSelectedRows()(0) + 1 = GridView2.RowCount Then
                 Exit Sub
             End If
-            Row = GridView2.GetSelectedRows()(0)
+            Row = GridView2.GetSelectedRows()(0) + 1
             Dim Codigo As String
-            Codigo = GridView2.GetRowCellDisplayText(CInt(Row + 1), "Código Cliente")
+            Codigo = GridView2.GetRowCellDisplayText(CInt(Row), "Código Cliente")
             SelecionaRegistro(Codigo, False)
-            GridView2.FocusedRowHandle = CInt(Row + 1)
+            GridView2.FocusedRowHandle = CInt(Row)
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
@@ -220,11 +220,11 @@ Partial Public Class FRM_Mala_Direta_Seleciona
             If GridView2.GetSelectedRows()(0) = 0 Then
                 Exit Sub
             End If
-            Row = GridView2.GetSelectedRows()(0)
+            Row = GridView2.GetSelectedRows()(0) - 1
             Dim Codigo As String
-            Codigo = GridView2.GetRowCellDisplayText(CInt(Row - 1), "Código Cliente")
+            Codigo = GridView2.GetRowCellDisplayText(CInt(Row), "Código Cliente")
             SelecionaRegistro(Codigo, False)
-            GridView2.FocusedRowHandle = CInt(Row - 1)
+            GridView2.FocusedRowHandle = CInt(Row)
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
