@@ -1722,7 +1722,7 @@ Partial Class FRM_Mala_Direta_Seleciona
         Me.btnMenuCadastroClientes.Caption = "Clientes"
         Me.btnMenuCadastroClientes.Id = 26
         Me.btnMenuCadastroClientes.ImageIndex = 5
-        Me.btnMenuCadastroClientes.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.L), System.Windows.Forms.Keys))
+        Me.btnMenuCadastroClientes.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys))
         Me.btnMenuCadastroClientes.Name = "btnMenuCadastroClientes"
         '
         'btnMenuAnterior
