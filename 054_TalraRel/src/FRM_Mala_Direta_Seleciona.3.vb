@@ -111,7 +111,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
                 If PreparaComandoSQL <> "" Then
                     PreparaComandoSQL = PreparaComandoSQL + " AND "
                 End If
-                PreparaComandoSQL = PreparaComandoSQL + "([Observação] like '%" & Replace(txtObservacao.Text, "'", "''") & " %')"
+                PreparaComandoSQL = PreparaComandoSQL + "([Observação] like '%" & Replace(txtObservacao.Text, "'", "''") & "%')"
 
             End If
 
