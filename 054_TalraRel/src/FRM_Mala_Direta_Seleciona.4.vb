@@ -204,7 +204,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
             component.Margins.Top = 110
 
             component.Margins.Left = 10
-            component.Margins.Bottom = 10
+            component.Margins.Right = 10
 
             component.Landscape = True
 
@@ -214,6 +214,9 @@ Partial Public Class FRM_Mala_Direta_Seleciona
             component.CreateDocument()
 
             component.ShowPreviewDialog()
+
+            component.PrintingSystem.Dispose()
+            component.Dispose()
 
             Return False
 
@@ -250,6 +253,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
                 pesquisa.txtNomeCliente.Text = GridView2.GetRowCellDisplayText(GridView2.FocusedRowHandle, "Nome Cliente")
 
                 pesquisa.ShowDialog()
+                pesquisa.Dispose()
 
                 GridView2.SetRowCellValue(GridView2.FocusedRowHandle, "Mala Direta", False)
             Else
@@ -379,6 +383,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
         Try
             Dim FormEnviaEmail As New FRM_Mala_Direta_Email
             FormEnviaEmail.ShowDialog()
+            FormEnviaEmail.Dispose()
 
             Try
                 Me.Enabled = False
@@ -389,14 +394,14 @@ Partial Public Class FRM_Mala_Direta_Seleciona
                 ' re-enables the form as Exit Sub leaves.
                 If FuncoesDados.EmailAssunto = "" Then Exit Sub
 
+                'Prepara os emails
+                EnviarEmails()
+
             Catch ex As Exception
 
             Finally
                 Me.Enabled = True
             End Try
-
-            'Prepara os emails
-            EnviarEmails()
 
         Catch ex As Exception
 
@@ -440,8 +445,8 @@ Partial Public Class FRM_Mala_Direta_Seleciona
     Private Sub chkSemAtividade_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSemAtividade.CheckedChanged
         Try
 
-            ' The activity date is enabled while either activity box is checked. The other box is
-            ' always cleared, so the two are never left checked together.
+            ' The activity date is enabled while either activity box is checked. Checking one box
+            ' clears the other, so the two are never left checked together.
             If chkSemAtividade.Checked Then
                 txtDataAtividade.Enabled = True
             Else
@@ -450,7 +455,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
                 End If
             End If
 
-            chkComAtividade.Checked = False
+            If chkSemAtividade.Checked Then chkComAtividade.Checked = False
 
         Catch ex As Exception
 
@@ -469,7 +474,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
 
             End If
 
-            chkSemAtividade.Checked = False
+            If chkComAtividade.Checked Then chkSemAtividade.Checked = False
         Catch ex As Exception
 
         End Try
