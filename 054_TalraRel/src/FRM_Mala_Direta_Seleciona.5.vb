@@ -16,7 +16,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
             End If
 
         Catch ex As Exception
-
+            FuncoesDados.MontaMsgBox(ex.Message, 1, paf_nome)
         End Try
     End Sub
 
@@ -26,7 +26,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
 
 
         Catch ex As Exception
-
+            FuncoesDados.MontaMsgBox(ex.Message, 1, paf_nome)
         End Try
     End Sub
 
