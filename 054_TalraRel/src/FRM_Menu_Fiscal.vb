@@ -93,7 +93,7 @@ Partial Public Class FRM_Menu_Fiscal
             ' through UsarCLS.
             PbMenuFiscal.UsarCLS = FuncoesDados.UsarCLS
             PbMenuFiscal.UsarECF = FuncoesDados.UsarECF
-            PbMenuFiscal.ExibirItensECF = True
+            PbMenuFiscal.ExibirItensECF = MostraOpcoesECF
 
         Catch ex As Exception
             FuncoesDados.UsarCLS.cErro.GravaLogErro(ex, Me, "", False)
