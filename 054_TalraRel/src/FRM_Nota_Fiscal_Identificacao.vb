@@ -310,7 +310,8 @@ Public Class FRM_Nota_Fiscal_Identificacao
             End If
 
         Catch ex As Exception
-
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
