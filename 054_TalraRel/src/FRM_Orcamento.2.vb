@@ -69,7 +69,7 @@ Partial Public Class FRM_Orcamento
         If Me.Width > 820 Then
             ' The product column grows or shrinks with the form width. For example, a width of
             ' 1280 gives 125 + 250 = 375, and a width of 800 gives 125.
-            Me.ColunaProduto.Width = 125 + (Me.Width - 1030)
+            Me.ColunaProduto.Width = Math.Max(125, 125 + (Me.Width - 1030))
         Else
             Me.ColunaProduto.Width = 125 + (Me.Width - 800)
         End If
@@ -270,6 +270,7 @@ Partial Public Class FRM_Orcamento
             PopulaOrcamento(ConsultaOrcamento.OrcamentoSelecionado)
         End If
 
+        ConsultaOrcamento.Dispose()
         ConsultaOrcamento = Nothing ' Libera a memória
     End Sub
 
@@ -491,7 +492,7 @@ Partial Public Class FRM_Orcamento
 
         ' The result feeds ajustarRodape, so this must run last, after every Enabled flag below
         ' has been set.
-        Me.btnMenuGravaOrcamento.Enabled = ((qtdeProdutos > 0 And (Status = 0 Or Status <> 2 Or Status <> 1)) And Not (AcaoUsuario = 1))
+        Me.btnMenuGravaOrcamento.Enabled = ((qtdeProdutos > 0 And (Status <> 2 And Status <> 1)) And Not (AcaoUsuario = 1))
 
         'Menu Cancela Orçamento
         Me.btnMenuCancelaOrcamento.Enabled = (qtdeProdutos > 0 And Status = 0) And (AcaoUsuario = 0 Or AcaoUsuario = 2 Or AcaoUsuario = 3)
