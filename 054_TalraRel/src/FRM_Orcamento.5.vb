@@ -209,6 +209,7 @@ Partial Public Class FRM_Orcamento
                     ' The item enters neither the list nor OrcamentoAtual.Itens unless IncluirItem
                     ' succeeds. On failure ItemAtual is kept so the quantity can be retyped.
                     If Not Me.IncluirItem() Then
+                        ItemAtual.ValorDesconto = PartidaDesconto
                         txtInputDado.Focus()
                         Exit Sub
                     End If
