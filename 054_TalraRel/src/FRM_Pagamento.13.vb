@@ -213,7 +213,7 @@ Partial Public Class FRM_Pagamento
             If ComCLS.FrmVenda = "PedidoVenda" Or ComCLS.FrmVenda = "NFe" Then
                 ' Restores the discount that came with the loaded order rather than clearing it.
                 Me.txtDesconto.Text = pedidoLOAD.Desconto
-            ElseIf ComCLS.FrmVenda <> "Entrega" And Convert.ToBoolean(ComCLS.RetiradaBalcaoTelaEntrega) = True Then
+            ElseIf ComCLS.FrmVenda <> "Entrega" Or Convert.ToBoolean(ComCLS.RetiradaBalcaoTelaEntrega) = True Then
                 ' Only the combo discount is kept when the manual discount is undone.
                 Me.txtDesconto.Text = FormataPreco(Combo.Resumo.ValorCombos)
             End If
@@ -379,7 +379,7 @@ Partial Public Class FRM_Pagamento
 
                 ElseIf ComCLS.FrmVenda = "NFe" And (C_decCampo(Me.txtDinheiro.Text) <> 0 Or C_decCampo(Me.txtCheque.Text) <> 0 Or C_decCampo(Me.txtCartao.Text) <> 0) Then
                     ' OK returns 1 and is stored as "S". Cancel is stored as "C".
-                    Resposta = MsgBox("Repique para casa ?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, Config.paf_nome)
+                    Resposta = MsgBox("Repique para casa ?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, Config.paf_nome)
                     ComCLS.perguntouRepique = True
                     RespostaJogarRepique = IIf(Resposta = 1, "S", "C")
                 ElseIf (ComCLS.FrmVenda = "Mesa" Or ComCLS.FrmVenda = "Cartão") And (Config.Config_Vendas_Cobrar_Servico Or Config.Config_Vendas_Pedir_Atendente) Then
@@ -456,9 +456,9 @@ Partial Public Class FRM_Pagamento
 
 
                 ' AndAlso binds tighter than Or, so this reads as: the rate fits inside the
-                ' service charge, OR (not a counter sale AndAlso attendant is required AndAlso an
+                ' service charge, OR (a counter sale AndAlso attendant is required AndAlso an
                 ' agent code is set).
-                If taxaCalculada <= C_decCampo(Me.txtServico.Text) Or (InStr(ComCLS.FrmVenda, "Balcão") = 0) AndAlso Config.Config_Balcao_PedirAtendenteAgente AndAlso Not String.IsNullOrEmpty(Config.ConfigAgenteCodigo) Then
+                If taxaCalculada <= C_decCampo(Me.txtServico.Text) Or (InStr(ComCLS.FrmVenda, "Balcão") <> 0) AndAlso Config.Config_Balcao_PedirAtendenteAgente AndAlso Not String.IsNullOrEmpty(Config.ConfigAgenteCodigo) Then
                     If ComissaoProcuraDivisao(arzNumero, taxaCalculada, False, guidNotaLocal, guidVendaGravarTexto, cancelamento) = False Then
                         CalculoComissao = False
                         Exit Function
