@@ -199,7 +199,8 @@ fim:
             StaticBarRetornoTouch.Caption = ControleTeclado1.ExibeValor
 
         Catch exc As Exception
-
+            ControleTeclado1.Tag = ""
+            ComCLS.cErro.GravaLogErro(exc, Me, "", False)
         Finally
             Timer2.Enabled = True
         End Try
