@@ -350,7 +350,7 @@ LabelRetorne:
             FinallyPagamento(True, Nothing, False, GuidVendaGravar.ToString, True, False)
 
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, "", False)
         End Try
     End Sub
 
@@ -677,8 +677,13 @@ LabelRetorne:
                 Exit Function
             End If
 
-            ' The form's split state, totals and card entries are reset before the database cancel
-            ' runs. If CancelaDivideCupomGeral fails, the screen is already unsplit.
+            If ComCLS.CancelaDivideCupomGeral(Configuracoes.Config.ConexaoDados, arzNumero) = False Then
+                MontaMsgBox("Erro ao cancelar divisão de cupons!", 3, Configuracoes.Config.paf_nome)
+                Exit Function
+            End If
+
+            ' The form's split state, totals and card entries are reset only after the database
+            ' cancel succeeds. If CancelaDivideCupomGeral fails, the screen stays split.
             Me.Varios_ECF = False
             Me.CarregouValor = False
             Me.MultiplyPgto = False
@@ -691,11 +696,6 @@ LabelRetorne:
             CartaoDeletaTxt(False, True)
 
             FrmTroco()
-
-            If ComCLS.CancelaDivideCupomGeral(Configuracoes.Config.ConexaoDados, arzNumero) = False Then
-                MontaMsgBox("Erro ao cancelar divisão de cupons!", 3, Configuracoes.Config.paf_nome)
-                Exit Function
-            End If
 
 
             If Licenca_TEF Then
