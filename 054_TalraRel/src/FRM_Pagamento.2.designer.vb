@@ -900,6 +900,7 @@ Partial Class FRM_Pagamento
         Me.PnTouch.Controls.Add(Me.btnChequeTouch)
         Me.PnTouch.Controls.Add(Me.btnDinheiroTouch)
         Me.PnTouch.Controls.Add(Me.StiGroupBox2)
+        Me.PnTouch.Controls.Add(Me.pnlInfosFidelidadeWebTouch)
         Me.PnTouch.Controls.Add(Me.Panel3)
         Me.PnTouch.Location = New System.Drawing.Point(1, 37)
         Me.PnTouch.Name = "PnTouch"
