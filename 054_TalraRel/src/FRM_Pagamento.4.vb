@@ -606,6 +606,7 @@ Partial Public Class FRM_Pagamento
             End If
 
             If ComCLS.FrmVenda = "NFe" Then
+                FrmLoad = False
                 ' The stored procedure generates the next coupon number. It must succeed before
                 ' the NFe parameters and values are prepared.
                 If ComCLS.ProcuraCampos1("Nº Cupom Atual", db, "Execute Numero_Cupom_Gera_Sequencial", False) = False Then
@@ -616,6 +617,7 @@ Partial Public Class FRM_Pagamento
                 Config.CupomPgto = ComCLS.Retorno1
                 parametrizacoesNFe()
                 preencheValoresNFe()
+                FrmLoad = True
             End If
 
             ' The null check covers a fiscal menu item that may not exist. In PDV/SAT mode it is
