@@ -337,7 +337,7 @@ Partial Public Class FRM_Pagamento
                 ' Enter_Cartao. Example: with the field at 50,00 and totalTefDll at 30 the result
                 ' is 20, so Enter_Cartao runs. With the field at 30,00 the result is 0, and Enter
                 ' only moves focus.
-                If C_decCampo(txtCartao.Text - totalTefDll) > 0 Then
+                If C_decCampo(txtCartao.Text) - totalTefDll > 0 Then
                     ' With pedidoTopay set, the card amount is not registered here, and Enter only
                     ' moves focus.
                     If Not pedidoTopay Then
