@@ -63,7 +63,7 @@ Partial Public Class FRM_Pagamento
                 resultado.Comprovantes = New List(Of ComprovanteTEF)
                 resultado.Comprovantes.Add(New ComprovanteTEF With {
                 .MensagemFormatada = ("Via Cliente:" & vbCrLf & row.Item("ComprovanteCliente").ToString()),
-                .Mensagem = ("Via Cliente:" & vbCrLf & row.Item("ComprovanteCliente").ToString()).Split(vbCrLf),
+                .Mensagem = ("Via Cliente:" & vbCrLf & row.Item("ComprovanteCliente").ToString()).Split(New String() {vbCrLf}, StringSplitOptions.None),
                 .TipoVia = TipoViaComprovanteTEF.ViaCliente
             })
 
@@ -73,7 +73,7 @@ Partial Public Class FRM_Pagamento
                     If (Not String.IsNullOrEmpty(row.Item("ComprovanteEstabelecimento").ToString())) Then
                         resultado.Comprovantes.Add(New ComprovanteTEF With {
                         .MensagemFormatada = ("Via Estabelecimento:" & vbCrLf & row.Item("ComprovanteEstabelecimento").ToString()),
-                        .Mensagem = ("Via Estabelecimento:" & vbCrLf & row.Item("ComprovanteEstabelecimento").ToString()).Split(vbCrLf),
+                        .Mensagem = ("Via Estabelecimento:" & vbCrLf & row.Item("ComprovanteEstabelecimento").ToString()).Split(New String() {vbCrLf}, StringSplitOptions.None),
                         .TipoVia = TipoViaComprovanteTEF.ViaCliente
                     })
                     End If
