@@ -191,7 +191,7 @@ Partial Public Class FRM_Pagamento
                         If InStr(ComCLS.FrmVenda, "Touch") > 0 Then
                             Me.txtDinheiro.Text = FormataPreco(C_decCampo(Me.txtDinheiro.Text) - C_decCampo(Me.txtTrocoDiferenca.Text))
                         Else
-                            If MsgBox("Troco/Vale de : " & Me.txtTrocoDiferenca.Text, MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Config.paf_nome) = MsgBoxResult.Ok Then
+                            If MsgBox("Troco/Vale de : " & Me.txtTrocoDiferenca.Text, MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Config.paf_nome) = MsgBoxResult.Ok Then
                                 Me.txtDinheiro.Text = FormataPreco(C_decCampo(Me.txtDinheiro.Text) - C_decCampo(Me.txtTrocoDiferenca.Text))
                             Else
                                 ' On Cancel the cash field is left as typed.
