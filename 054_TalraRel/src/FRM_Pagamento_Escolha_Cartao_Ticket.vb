@@ -163,7 +163,7 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
 
             ListViewObs.Items.Clear()
 
-            Dim con As New SqlConnection(Configuracoes.Config.ConexaoDados)
+            Using con As New SqlConnection(Configuracoes.Config.ConexaoDados)
             Dim sde As SqlDataReader
             ' The command text is the procedure name set by MontaTelaCartao or MontaTelaTicket
             ' (its trailing space separates name from arguments), then the store code and a
@@ -171,6 +171,7 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
             Dim cmd As New SqlCommand(Sqlinsert & Formata_Numerico_Dados(ConfigLoja) & ",'" & "'", con)
             con.Open()
             sde = cmd.ExecuteReader()
+            Using sde
 
             While sde.Read()
                 ' NomeCampo and NomeCampo2 must match column names in the procedure's result, or
@@ -181,6 +182,8 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
                     Return False
                 End If
             End While
+            End Using
+            End Using
 
             Try
                 ' Throws when no rows came back; swallowed so an empty list still counts as
