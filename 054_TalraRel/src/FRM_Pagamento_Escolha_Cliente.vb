@@ -266,6 +266,8 @@ Public Class FRM_Pagamento_Escolha_Cliente
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            txtBusca.Enabled = True
         End Try
     End Sub
     Private Function ConfirmaPt() As Boolean
