@@ -325,7 +325,7 @@ Partial Public Class FRM_Pagamento_Parcelas
             CentavosValorTotalPedido = CDblMister(ValorTotalConta) - CDblMister(Int(ValorTotalConta))
 
             Dim ValorTemporario As String = CDblMister(Int(ValorTotalConta))
-            ' The loop ends as soon as share times line count equals the tested amount exactly in
+            ' The loop ends as soon as the two-decimal share times line count equals the tested amount exactly in
             ' floating point. Each miss lowers the amount by 1 and counts it in Contador, and that
             ' count is later added to instalment 1. For 101 over 4 lines the share is 25.25 and
             ' the loop ends at once with Contador 0.
@@ -333,7 +333,7 @@ Partial Public Class FRM_Pagamento_Parcelas
 
                 ValorParcela = CDblMister(ValorTemporario) / CDblMister(NumeroLinhasVisivel)
 
-                If (CDblMister(ValorParcela) * CDblMister(NumeroLinhasVisivel)) = CDblMister(ValorTemporario) Then
+                If (Math.Round(CDblMister(ValorParcela), 2) * CDblMister(NumeroLinhasVisivel)) = CDblMister(ValorTemporario) Then
                     Exit Do
                 End If
 
