@@ -11,7 +11,9 @@ Partial Public Class FRM_Pedido
     Private Sub FRM_Pedido_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Puts back the online stock setting that FrmLoad saved before forcing it to True, so the
         ' override lasts only while this form is open.
-        Propriedades.Config_Vendas_Baixar_Estoque_OnLine = estoqueOnlineTemp
+        If carregouForm Then
+            Propriedades.Config_Vendas_Baixar_Estoque_OnLine = estoqueOnlineTemp
+        End If
     End Sub
 
     Private Sub FRM_Pedido_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
