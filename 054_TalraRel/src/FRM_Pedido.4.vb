@@ -298,9 +298,9 @@ Partial Public Class FRM_Pedido
                 ' 2.00.
                 Dim DescontoOutros As Decimal = ItemAtual.DescontoItem
 
-                ' Only quantities above 1 scale the discount, so 1 or a fraction such as 0.500
-                ' keeps the per-unit value.
-                If ItemAtual.Quantidade > 1 Then
+                ' Any quantity other than 1 scales the discount, so a fraction such as 0.500
+                ' reduces the per-unit value proportionally.
+                If ItemAtual.Quantidade <> 1 Then
                     ItemAtual.DescontoItem = ItemAtual.DescontoItem * ItemAtual.Quantidade
                 End If
 
@@ -338,6 +338,7 @@ Partial Public Class FRM_Pedido
                 ItemAtual.DescontoItem += ItemAtual.DescontoSocioTorcedor
 
                 If IncluirItem() = False Then
+                    ItemAtual.DescontoItem = DescontoOutros
                     txtInputDado.Focus()
                     Return
                 Else
@@ -567,6 +568,7 @@ Partial Public Class FRM_Pedido
         frmSubTotais.TotaisPedido(PedidoAtual.CodigoPedido, Convert.ToInt32(ClassesDraveDex.ClasseFuncoesGerais.ConfigLoja))
 
         frmSubTotais.ShowDialog()
+        frmSubTotais.Dispose()
 
     End Sub
 
