@@ -464,7 +464,7 @@ Partial Class FRM_Pedido
         Me.txtBairroEntrega.Formatacao = Controles.TextoNumerico.TipoFormatacao.Normal
         Me.txtBairroEntrega.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Normal
         Me.txtBairroEntrega.Location = New System.Drawing.Point(4, 202)
-        Me.txtBairroEntrega.MaxLength = 12
+        Me.txtBairroEntrega.MaxLength = 100
         Me.txtBairroEntrega.MostrarMensagem = True
         Me.txtBairroEntrega.Name = "txtBairroEntrega"
         Me.txtBairroEntrega.Size = New System.Drawing.Size(109, 20)
@@ -500,7 +500,7 @@ Partial Class FRM_Pedido
         Me.txtCEPEntrega.Size = New System.Drawing.Size(77, 20)
         Me.txtCEPEntrega.TabIndex = 348
         Me.txtCEPEntrega.Tag = "OBRIGATORIO"
-        Me.txtCEPEntrega.Text = "12345-678"
+        Me.txtCEPEntrega.Text = ""
         '
         'Label24
         '
