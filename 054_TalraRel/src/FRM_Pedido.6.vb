@@ -56,9 +56,8 @@ Partial Public Class FRM_Pedido
                 Exit Function
             End If
 
-            ' The result of UpdatePedido is not checked, so the form is cleared whether or not
-            ' the save succeeded.
-            UpdatePedido()
+            ' The form is cleared only when UpdatePedido reports that the save succeeded.
+            If Not UpdatePedido() Then Exit Function
 
             Me.FrmErase()
 
@@ -122,7 +121,7 @@ Partial Public Class FRM_Pedido
                 ItemAtual.TipoNota = itemRetorno.TipoNota
                 ItemAtual.DescontoItem = itemRetorno.DescontoItem
                 ItemAtual.Status = itemRetorno.Status
-                ItemAtual.PercentualDesconto = ItemAtual.PercentualDesconto
+                ItemAtual.PercentualDesconto = itemRetorno.PercentualDesconto
                 ItemAtual.BaixaEstoqueOnLine = True 'pra corrigir baixa estoque OnLine
                 ItemAtual.DescontoSocioTorcedor = itemRetorno.DescontoSocioTorcedor
                 ItemAtual.GuidVenda = itemRetorno.GuidVenda
@@ -405,6 +404,7 @@ Partial Public Class FRM_Pedido
             Else
                 PedidoRecebidoOk = True
             End If
+            frmReceb.Dispose()
 
             If PedidoRecebidoOk Then
                 ' The status changes to Liberado before any printing choice is made.
@@ -458,9 +458,9 @@ Partial Public Class FRM_Pedido
                     AddHandler Link.CreateReportFooterArea, AddressOf Pedido_CreateReportFooterArea
 
                     Dim footerArea As New DevExpress.XtraPrinting.PageFooterArea()
-                    ' {0} and {1} are filled in by the printing system with the page number
+                    ' [Page #] and [Pages #] are filled in by the printing system with the page number
                     ' and page count.
-                    footerArea.Content.Add("Página {0} of {1}")
+                    footerArea.Content.Add("Página [Page #] of [Pages #]")
                     footerArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
                     Dim phf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerArea)
 
@@ -516,6 +516,7 @@ Partial Public Class FRM_Pedido
             If Not ClassesDraveDex.BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, sql, Config.TemWEB, True, False) Then
                 Return False
             End If
+            Return True
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", True)
