@@ -377,7 +377,7 @@ Partial Public Class FRM_Pedido
         Dim PedidoFaturar As New Pedido
         ' The order code is kept in a local so the reload below does not depend on PedidoAtual
         ' once the form has been cleared.
-        Dim CodigoPedido As Integer = PedidoAtual.CodigoPedido
+        Dim CodigoPedido As Integer = If(PedidoAtual Is Nothing, 0, PedidoAtual.CodigoPedido)
 
         Try
 
