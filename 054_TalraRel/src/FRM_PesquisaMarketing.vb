@@ -46,15 +46,13 @@ Public Class FRM_PesquisaMarketing
 #Region " Funções "
 
     ''' <summary>
-    ''' This also clears the read-only customer code and name, so a later save is built from an
-    ''' empty customer code.
+    ''' The read-only customer code and name are kept, so a later save still carries the
+    ''' customer code.
     ''' </summary>
     Private Sub LimpaCampos()
 
         Try
 
-            txtCodigoCliente.Text = ""
-            txtNomeCliente.Text = ""
             txtNota.Text = ""
             txtComentario.Text = ""
 
@@ -108,7 +106,7 @@ Public Class FRM_PesquisaMarketing
     ''' succeeded; the form stays open on any earlier exit.
     ''' </summary>
     Public Function GravarPesquisa() As Boolean
-        Dim Passou As Boolean = False
+        Passou = False
 
         If txtNota.Text = "" Then
             MsgBox("Nota em branco !", MsgBoxStyle.Information, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
