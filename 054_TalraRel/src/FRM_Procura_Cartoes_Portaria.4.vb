@@ -275,6 +275,7 @@ Partial Public Class FRM_Procura_Cartoes_Portaria
 
                                 If PropertyCalculaNumero(ArrCartao, Me.txtSubtotal, Me.txtServico, Me.txtDesconto, Me.txtTotal, Me.txtNumeroItens, ComCLS.FrmVenda, Me.txtTaxaEntrega, 0, 0, 0, 0, False, 0) = False Then
                                     MsgBox("Erro ao calcular o total do cartao: " & Me.GridView2.GetRowCellDisplayText(a, "Cartão"), MsgBoxStyle.Critical, Config.paf_nome)
+                                    ComCLS.StatusNumeroDelete(Config.ConexaoDados, Me.GridView2.GetRowCellDisplayText(a, "Cartão"), Config.TerminalNumero, ComCLS.FrmVenda, False, False)
                                     Exit Function
                                 End If
 
@@ -338,6 +339,7 @@ Partial Public Class FRM_Procura_Cartoes_Portaria
                                 ' menu, buttons and cursor.
                                 If PedidoRecebidoOk = False Then
                                     MsgBox("Erro ao efetuar baixa do cartao: " & Me.GridView2.GetRowCellDisplayText(a, "Cartão"), MsgBoxStyle.Critical, Config.paf_nome)
+                                    ComCLS.StatusNumeroDelete(Config.ConexaoDados, Me.GridView2.GetRowCellDisplayText(a, "Cartão"), Config.TerminalNumero, ComCLS.FrmVenda, False, False)
                                     Exit Function
                                 End If
 
@@ -415,6 +417,7 @@ Partial Public Class FRM_Procura_Cartoes_Portaria
 
     Private Sub FRM_Procura_Cartoes_Portaria_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Marks the form as no longer open.
+        If e.Cancel Then Exit Sub
         Me.FormAberto = False
     End Sub
 End Class
