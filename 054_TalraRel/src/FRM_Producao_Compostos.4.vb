@@ -49,6 +49,8 @@ Partial Public Class FRM_Producao_Compostos
                         MsgBox("Erro ao gravar no banco o produto do código (" & prCodigo & ") !", MsgBoxStyle.Critical, paf_nome)
                         Exit Function
                     End If
+                    ' The written row gets its control number, so a later save skips it.
+                    DataSet_Producao.Tables(0).Rows(i).Item("Código Transferencia") = ProdutoProduzido
                 End If
             Next
 
