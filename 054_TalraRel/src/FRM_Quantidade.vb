@@ -116,7 +116,12 @@ Public Class FRM_Quantidade
             MessageBox.Show("Informar a quantidade desperdiçada! " & Environment.NewLine & "Refaça a operação!", Config.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         Else
-            Quantidade = Convert.ToDouble(IIf(Me.txtQtd.Text = "", 0, Me.txtQtd.Text))
+            Dim valor As Double
+            If Not Double.TryParse(Me.txtQtd.Text, valor) Then
+                MessageBox.Show("Informar a quantidade desperdiçada! " & Environment.NewLine & "Refaça a operação!", Config.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+            Quantidade = valor
         End If
 
         ' An amount equal to the amount sold is accepted. If it is larger, the form stays open
