@@ -128,6 +128,10 @@ Public Class FRM_Recebimento_Motoqueiro
 
             For I = 0 To DSTable.Tables(0).Rows.Count - 1
 
+                Subtotal = Nothing
+                TaxaEntrega = Nothing
+                Desconto = Nothing
+                FP = Nothing
                 If IsDBNull(DSTable.Tables(0).Rows(I).Item("Subtotal")) = False Then Subtotal = DSTable.Tables(0).Rows(I).Item("Subtotal")
                 If IsDBNull(DSTable.Tables(0).Rows(I).Item("Taxa Entrega")) = False Then TaxaEntrega = DSTable.Tables(0).Rows(I).Item("Taxa Entrega")
                 If IsDBNull(DSTable.Tables(0).Rows(I).Item("Desconto")) = False Then Desconto = DSTable.Tables(0).Rows(I).Item("Desconto")
@@ -591,6 +595,14 @@ Public Class FRM_Recebimento_Motoqueiro
                     End If
 
                     '=========================================================================
+
+                    Dinheiro = Nothing
+                    Cheque = Nothing
+                    Cartao = Nothing
+                    Ticket = Nothing
+                    ContraVale = Nothing
+                    Assinada = Nothing
+                    Cortesia = Nothing
 
                     If FP = "DINHEIRO" Then
                         ' The branches are tested in this order: DINHEIRO and CHEQUE by name, then
