@@ -302,6 +302,10 @@ Partial Public Class FRM_RelatorioBalancete
             ' The preview dialog is modal, so True is returned only after the user closes it.
             compositeLink.ShowPreviewDialog()
 
+            Dim printingSystemUsado As PrintingSystem = compositeLink.PrintingSystem
+            compositeLink.Dispose()
+            printingSystemUsado.Dispose()
+
             PrintRelatorioBalancete = True
 
 
