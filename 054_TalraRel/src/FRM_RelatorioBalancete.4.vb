@@ -247,6 +247,7 @@ Partial Public Class FRM_RelatorioBalancete
         Try
             PrintRelatorioBalancete()
         Catch ex As Exception
+            ClassesDraveDex.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
 
         End Try
     End Sub
@@ -261,6 +262,7 @@ Partial Public Class FRM_RelatorioBalancete
 
             Call ExportaRelatoriosExcel(GridControl2, "C:\Ms\DraveDex\Relatorios\", "RelatoriosBalancete.xls", "Arquivos Excel (*.xls)|*.xls")
         Catch ex As Exception
+            ClassesDraveDex.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
         End Try
     End Sub
 
