@@ -183,9 +183,9 @@ Partial Public Class FRM_RelatorioCardapio
             ComCLS.EmBranco(arzDataUmRelatorio)
             ComCLS.EmBranco(arzDataDoisRelatorio)
 
-            ' The code is built from ConfigLoja, not from the chosen store. For example, store 3
+            ' The code is built from the chosen store. For example, store 3
             ' gives "LJ03", and 123 gives "LJ123".
-            ArmazenaLojaExporta = "LJ" & CDbl(ConfigLoja).ToString("00")
+            ArmazenaLojaExporta = "LJ" & CDbl(crtNumero(SelecaoLojaC)).ToString("00")
             ArmazenaDataExporta = "DT" & Replace(Now.ToShortDateString, "/", "")
 
             If AjustaGrade Then
@@ -411,6 +411,7 @@ Partial Public Class FRM_RelatorioCardapio
 
     Private Function Imprime80Colunas() As Boolean
         Imprime80Colunas = False
+        Dim pcl3 As DevExpress.XtraPrinting.PrintableComponentLink = Nothing
         Try
 
             ' An empty list stops here, before the printing link is created.
@@ -421,7 +422,6 @@ Partial Public Class FRM_RelatorioCardapio
 
             Me.Cursor = Cursors.WaitCursor
 
-            Dim pcl3 As DevExpress.XtraPrinting.PrintableComponentLink
             Dim phfArmazena As DevExpress.XtraPrinting.PageHeaderFooter
             Dim pfaArmazena As DevExpress.XtraPrinting.PageFooterArea
 
@@ -469,6 +469,11 @@ Partial Public Class FRM_RelatorioCardapio
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
+            If pcl3 IsNot Nothing Then
+                Dim psArmazena As DevExpress.XtraPrinting.PrintingSystem = pcl3.PrintingSystem
+                pcl3.Dispose()
+                If psArmazena IsNot Nothing Then psArmazena.Dispose()
+            End If
             Me.Cursor = Cursors.Default
         End Try
     End Function
