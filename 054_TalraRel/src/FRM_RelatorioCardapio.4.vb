@@ -678,7 +678,7 @@ Partial Public Class FRM_RelatorioCardapio
             CarregaRelatorio(True)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
 
         End Try
 
@@ -810,7 +810,7 @@ Partial Public Class FRM_RelatorioCardapio
             Imprime40Colunas(False)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -856,7 +856,7 @@ Partial Public Class FRM_RelatorioCardapio
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -892,7 +892,7 @@ Partial Public Class FRM_RelatorioCardapio
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
