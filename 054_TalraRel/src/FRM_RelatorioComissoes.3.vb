@@ -5,6 +5,8 @@ Imports Util.FileIO
 Partial Public Class FRM_RelatorioComissoes
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private ComissaoPorDia As Boolean
+
 #Region "Carrega Ficha"
     Private Sub FRM_RelatorioComissoes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -277,6 +279,8 @@ Partial Public Class FRM_RelatorioComissoes
                 Exit Function
             End If
 
+            ComissaoPorDia = ChkData.Checked
+
             Me.Cursor = Cursors.Default
             lblAguarde.Visible = False
 
@@ -393,7 +397,7 @@ Partial Public Class FRM_RelatorioComissoes
             ' With the by-day split, each attendant row carries its own Data Caixa, so the
             ' drill-down covers only that day. Without the split, Data stays empty and the whole
             ' range is used.
-            If ChkData.Checked = True Then
+            If ComissaoPorDia = True Then
                 Data = crtData(GridView1.GetRowCellDisplayText(GridView1.FocusedRowHandle, "Data Caixa"))
             End If
 
@@ -479,7 +483,7 @@ Partial Public Class FRM_RelatorioComissoes
             ' charge. No keeps only lines with [Cobrar Serviço] = 1. The date rule is the same on
             ' both branches.
             If MsgBox("Incluir produtos sem serviço ?", MsgBoxStyle.Question + vbYesNo, Config.paf_nome) = vbYes Then
-                If ChkData.Checked = True Then
+                If ComissaoPorDia = True Then
                     LinhaComando = LinhaComando & " AND C.[Data Caixa] = " & Data
                 Else
                     LinhaComando = LinhaComando & " AND C.[Data Caixa] >= " & arzDataUmRelatorio & _
@@ -487,7 +491,7 @@ Partial Public Class FRM_RelatorioComissoes
                 End If
             Else
                 LinhaComando = LinhaComando & " AND C.[Cobrar Serviço] = 1 "
-                If ChkData.Checked = True Then
+                If ComissaoPorDia = True Then
                     LinhaComando = LinhaComando & " AND C.[Data Caixa] = " & Data
                 Else
                     LinhaComando = LinhaComando & " AND C.[Data Caixa] >= " & arzDataUmRelatorio & _
@@ -614,8 +618,8 @@ Partial Public Class FRM_RelatorioComissoes
             AddHandler Link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim pageFooterArea1 As DevExpress.XtraPrinting.PageFooterArea = New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} and {1} are replaced by the page number and the page count.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are replaced by the page number and the page count.
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim Versaorodape As DevExpress.XtraPrinting.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)
 
