@@ -69,7 +69,7 @@ Partial Public Class FRM_RelatorioComissoes
             '''''''''''''''''''''''''''
             'IMPRIME
             With hhcomponentLink
-                .PageHeaderFooter = brgNulo
+                .PageHeaderFooter = phfBase
                 .Margins.Bottom = 5
                 .Margins.Top = 5
                 .Margins.Left = 5
@@ -521,14 +521,17 @@ FIM:
             CONTGROUP = CONTGROUP + 1
 
             'DATA
-            If ChkData.Checked = True Then
-                ColDataCaixa.Visible = True
-                ColDataCaixa.GroupIndex = CONTGROUP
-                ColDataCaixa.Group()
-                ColDataCaixa.Visible = False
-                CONTGROUP = CONTGROUP + 1
-            Else
-                ColDataCaixa.Visible = False
+            Dim DataProdutoCol As DevExpress.XtraGrid.Columns.GridColumn = GridView2.Columns(ColDataCaixa.FieldName)
+            If DataProdutoCol IsNot Nothing Then
+                If ChkData.Checked = True Then
+                    DataProdutoCol.Visible = True
+                    DataProdutoCol.GroupIndex = CONTGROUP
+                    DataProdutoCol.Group()
+                    DataProdutoCol.Visible = False
+                    CONTGROUP = CONTGROUP + 1
+                Else
+                    DataProdutoCol.Visible = False
+                End If
             End If
 
             'periodo
