@@ -141,6 +141,8 @@ Partial Public Class FRM_RelatorioComposicoes
             Application.DoEvents()
             Return True
         Catch ex As Exception
+            lblAguarde.Visible = False
+            Me.Cursor = Cursors.Default
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
@@ -206,6 +208,8 @@ Partial Public Class FRM_RelatorioComposicoes
 
         ' Enter, Up and Down reload the ingredients of the focused compound.
         If e.KeyCode = Keys.Return Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up Then
+            If e.KeyCode = Keys.Down Then GridView1.MoveNext() : e.Handled = True
+            If e.KeyCode = Keys.Up Then GridView1.MovePrev() : e.Handled = True
             CarregaProdutos(True)
         End If
     End Sub
@@ -239,12 +243,15 @@ Partial Public Class FRM_RelatorioComposicoes
                     End If
                 Next
             End If
+            If Loja = "" Then
+                MsgBox("Escolha alguma loja !", MsgBoxStyle.Exclamation, Configuracoes.Config.paf_nome)
+                Exit Sub
+            End If
             If Individual Then
-                ' Same reset as in Filtrar, and the store grid is also emptied.
+                ' Same reset as in Filtrar.
                 If Not FuncoesDados.VerificaUmaLojaSelecionada(GridView5) Then
                     MarcarTodos = False
                     MarcaDesmarca()
-                    GridControlLojas.DataSource = Nothing
                     Exit Sub
                 End If
                 ' Composto joins name and code. char(15) pads the code with trailing spaces, so
@@ -277,6 +284,8 @@ Partial Public Class FRM_RelatorioComposicoes
                 Exit Sub
             End If
         Catch ex As Exception
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
