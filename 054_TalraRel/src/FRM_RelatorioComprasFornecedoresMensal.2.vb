@@ -268,7 +268,7 @@ Partial Public Class FRM_RelatorioComprasFornecedoresMensal
             pageFooterAreaTop.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim headerFooterTop As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterAreaTop)
             Figura = PictureBox1.Image
-            link.PageHeaderFooter = brick
+            link.PageHeaderFooter = headerFooterTop
             link.Margins.Bottom = 5
             link.Margins.Top = 5
             link.Margins.Left = 5
@@ -418,6 +418,7 @@ Partial Public Class FRM_RelatorioComprasFornecedoresMensal
 
         ' On a load failure it returns with no row-count message.
         If CarregaGridTotalLocal(ConexaoFuncoesDados, GridControl2, tabelasql, Config.TemWEB) = False Then
+            lblAguarde.Visible = False
             Me.Cursor = Cursors.Default
             Exit Function
         End If
