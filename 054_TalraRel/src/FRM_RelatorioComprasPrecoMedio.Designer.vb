@@ -454,7 +454,7 @@ Partial Class FRM_RelatorioComprasPrecoMedio
         Me.ColProduto.OptionsColumn.AllowEdit = False
         Me.ColProduto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
         Me.ColProduto.OptionsColumn.ReadOnly = True
-        Me.ColProduto.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Cheque", "{0:n2}")})
+        Me.ColProduto.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.None, "Nome Produto", "{0:n2}")})
         Me.ColProduto.Visible = True
         Me.ColProduto.VisibleIndex = 1
         Me.ColProduto.Width = 389
