@@ -146,6 +146,7 @@ Public Class FRM_RelatorioComprasPrecoMedio
 
             If FuncoesDados.CarregaGridTotalLocal(ConexaoFuncoesDados, GridControl1, SQL, Config.TemWEB) = False Then
                 Me.Cursor = Cursors.Default
+                lblAguarde.Visible = False
                 'Deu erro
                 Exit Function
             End If
@@ -277,6 +278,8 @@ Public Class FRM_RelatorioComprasPrecoMedio
             link.CreateDocument()
 
             link.ShowPreviewDialog()
+            link.Dispose()
+            printingSystem.Dispose()
 
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
@@ -476,6 +479,7 @@ Public Class FRM_RelatorioComprasPrecoMedio
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MsgBox("Erro: " & ex.Message)
         End Try
     End Sub
 
@@ -490,6 +494,7 @@ Public Class FRM_RelatorioComprasPrecoMedio
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MsgBox("Erro: " & ex.Message)
         End Try
     End Sub
 
