@@ -462,7 +462,7 @@ Me.ColProduto.Name = "ColProduto"
 Me.ColProduto.OptionsColumn.AllowEdit = False
 Me.ColProduto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
 Me.ColProduto.OptionsColumn.ReadOnly = True
-Me.ColProduto.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Cheque", "{0:n2}")})
+Me.ColProduto.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Nome Produto", "{0:n0}")})
 Me.ColProduto.Visible = True
 Me.ColProduto.VisibleIndex = 1
 Me.ColProduto.Width = 330
