@@ -11,6 +11,7 @@ Public Class FRM_RelatorioComprasProdutos
     ''' </summary>
     Dim ExpandirLojas As Boolean = True
     Dim PodeFechar As Boolean
+    Dim FocoInicial As Boolean = False
     Dim SelecaoLojasC As String = ""
     Dim SelecaoLojas As String = ""
 
@@ -195,6 +196,7 @@ Public Class FRM_RelatorioComprasProdutos
             Grava_Arquivo_Texto("c:\ms\dravedex\comando.txt", strSQL)
 
             If Not CarregaGridTotalLocal(ConexaoFuncoesDados, GridControl1, strSQL, Config.TemWEB) Then
+                lblAguarde.Visible = False
                 Me.Cursor = System.Windows.Forms.Cursors.Default
                 Exit Function
             End If
@@ -312,8 +314,8 @@ Public Class FRM_RelatorioComprasProdutos
             AddHandler printableComponentLink1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim footer As New DevExpress.XtraPrinting.PageFooterArea()
-            ' In the footer text, {0} is the page number and {1} is the page count.
-            footer.Content.Add("Página {0} of {1}")
+            ' In the footer text, [Page #] is the page number and [Pages #] is the page count.
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim phf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
 
@@ -339,9 +341,12 @@ Public Class FRM_RelatorioComprasProdutos
 
     Private Sub FRM_RelatorioComprasProdutos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
-            ' This runs on every repaint, so focus returns to the start date whenever the form
-            ' redraws.
-            txtDataInicio.Focus()
+            ' This acts on the first paint only, so focus starts on the start date and is not
+            ' pulled back when the form redraws.
+            If Not FocoInicial Then
+                FocoInicial = True
+                txtDataInicio.Focus()
+            End If
         Catch ex As Exception
 
         End Try
@@ -508,8 +513,10 @@ Public Class FRM_RelatorioComprasProdutos
             ' Excel export takes the grid control, while HTML and text export take the view.
             ExportaRelatoriosExcel(GridControl1, "C:\Ms\DraveDex\Relatorios\", "RelatoriosCompraProdutos.xls", "Arquivos Excel (*.xls)|*.xls")
         Catch ex As Exception
-            ' On failure only the cursor is reset. No message is shown.
+            ' On failure the cursor is reset and the error is shown.
             Cursor = Cursors.Default
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         End Try
     End Sub
 
