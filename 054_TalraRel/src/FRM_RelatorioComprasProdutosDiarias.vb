@@ -305,7 +305,11 @@ Public Class FRM_RelatorioComprasProdutosDiarias
 
         Try
 
-            txtDataInicio.Focus()
+            Static FocoInicialFeito As Boolean = False
+            If Not FocoInicialFeito Then
+                FocoInicialFeito = True
+                txtDataInicio.Focus()
+            End If
         Catch ex As Exception
         End Try
     End Sub
@@ -407,6 +411,8 @@ Public Class FRM_RelatorioComprasProdutosDiarias
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
 
     End Sub
@@ -425,6 +431,8 @@ Public Class FRM_RelatorioComprasProdutosDiarias
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
 
     End Sub
@@ -444,6 +452,8 @@ Public Class FRM_RelatorioComprasProdutosDiarias
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
 
     End Sub
