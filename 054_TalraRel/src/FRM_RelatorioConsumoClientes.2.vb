@@ -351,6 +351,9 @@ Partial Public Class FRM_RelatorioConsumoClientes
 
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up Then
 
+                If e.KeyCode = Keys.Down Then Me.GridView1.MoveNext() : e.Handled = True
+                If e.KeyCode = Keys.Up Then Me.GridView1.MovePrev() : e.Handled = True
+
                 CarregaCupons()
 
                 Exit Sub
