@@ -163,6 +163,8 @@ Partial Public Class FRM_RelatorioConsumoClientes
             ' CreateDocument must run before ShowPreviewDialog, or the preview has no pages.
             printTool.CreateDocument()
             printTool.ShowPreviewDialog()
+            printTool.PrintingSystem.Dispose()
+            printTool.Dispose()
             status = True
             Return status
 
@@ -225,6 +227,8 @@ Partial Public Class FRM_RelatorioConsumoClientes
 
             printTool.CreateDocument()
             printTool.ShowPreviewDialog()
+            printTool.PrintingSystem.Dispose()
+            printTool.Dispose()
 
             status = True
             Return status
