@@ -386,7 +386,7 @@ SaiFunction:
             area.LineAlignment = BrickAlignment.Near
             header = New PageHeaderFooter(Nothing, area)
             Figura = PictureBox1.Image
-            link.PageHeaderFooter = Nothing
+            link.PageHeaderFooter = header
             link.Margins.Bottom = 5
             link.Margins.Top = 5
             link.Margins.Left = 5
@@ -394,6 +394,8 @@ SaiFunction:
             link.Landscape = True
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
             PrintRelatorio = True
             Exit Function
 
