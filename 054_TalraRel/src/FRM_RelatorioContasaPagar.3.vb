@@ -159,6 +159,8 @@ Partial Public Class FRM_RelatorioContasaPagar
         Try
             PrintRelatorio()
         Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         End Try
     End Sub
     Private Sub btnMenuExportaExcel_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaExcel.ItemClick
@@ -180,6 +182,8 @@ Partial Public Class FRM_RelatorioContasaPagar
                 FuncoesDados.MontaMsgBox("Lista sem dados !", 2, ClassesDraveDex.Configuracoes.Config.paf_nome)
             End If
         Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         End Try
     End Sub
     Private Sub btnMenuExportaHtml_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaHtml.ItemClick
@@ -196,6 +200,8 @@ Partial Public Class FRM_RelatorioContasaPagar
                 FuncoesDados.MontaMsgBox("Lista sem dados !", 2, ClassesDraveDex.Configuracoes.Config.paf_nome)
             End If
         Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         End Try
     End Sub
     Private Sub btnMenuExportaTxt_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaTxt.ItemClick
@@ -211,6 +217,8 @@ Partial Public Class FRM_RelatorioContasaPagar
                 FuncoesDados.MontaMsgBox("Lista sem dados !", 2, ClassesDraveDex.Configuracoes.Config.paf_nome)
             End If
         Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         End Try
     End Sub
 #End Region
