@@ -26,6 +26,7 @@ Public Class FRM_RelatorioContasaPagarComparativo
     Private ArmazenaLojaExporta As String
     Private ArmazenaPlanoExporta As String
     Private ArmazenaDtEscolhida As String
+    Private FocoInicialPendente As Boolean = True
 
     Public Sub New()
         MyBase.New()
@@ -352,8 +353,8 @@ Public Class FRM_RelatorioContasaPagarComparativo
 
             pagefooter1 = New PageFooterArea()
 
-            ' {0} and {1} are filled with the current page and the page count.
-            pagefooter1.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the current page and the page count.
+            pagefooter1.Content.Add("Página [Page #] of [Pages #]")
 
             pagefooter1.LineAlignment = BrickAlignment.Near
 
@@ -379,6 +380,10 @@ Public Class FRM_RelatorioContasaPagarComparativo
             'Tela de Preview
             link1.ShowPreviewDialog()
 
+            link1.PrintingSystem.Dispose()
+
+            link1.Dispose()
+
             bRetorno = True
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
@@ -392,7 +397,10 @@ Public Class FRM_RelatorioContasaPagarComparativo
 
     Private Sub FRM_RelatorioContasaPagarComparativo_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
-            FuncoesDados.LimpaeFoco(txtDataInicio, False)
+            If FocoInicialPendente Then
+                FocoInicialPendente = False
+                FuncoesDados.LimpaeFoco(txtDataInicio, False)
+            End If
         Catch ex As Exception
 
         End Try
