@@ -147,6 +147,8 @@ Partial Public Class FRM_RelatorioContasaPagarMensal
 
     Private Function PrintRelatorioFRM() As Boolean
         PrintRelatorioFRM = False
+        Dim ps As DevExpress.XtraPrinting.PrintingSystem = Nothing
+        Dim pcl As DevExpress.XtraPrinting.PrintableComponentLink = Nothing
         Try
 
             ' An empty list stops here with a message. Finally still resets the cursor, which is
@@ -158,7 +160,8 @@ Partial Public Class FRM_RelatorioContasaPagarMensal
 
             Cursor = Cursors.WaitCursor
 
-            Dim pcl As DevExpress.XtraPrinting.PrintableComponentLink = New DevExpress.XtraPrinting.PrintableComponentLink(New DevExpress.XtraPrinting.PrintingSystem())
+            ps = New DevExpress.XtraPrinting.PrintingSystem()
+            pcl = New DevExpress.XtraPrinting.PrintableComponentLink(ps)
             pcl.Component = GridControl2
 
             ' With the multi-store licence, the store code is appended and "LJ" becomes " Loja:".
@@ -205,6 +208,8 @@ Partial Public Class FRM_RelatorioContasaPagarMensal
 
         Finally
             Cursor = Cursors.Default
+            If pcl IsNot Nothing Then pcl.Dispose()
+            If ps IsNot Nothing Then ps.Dispose()
         End Try
     End Function
 
