@@ -329,12 +329,17 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
         End Try
     End Sub
 
+    Private FocoInicialAplicado As Boolean = False
+
     ''' <summary>
-    ''' This runs on every repaint, so focus goes back to the start date whenever the form redraws.
+    ''' This runs on every repaint, but focus goes to the start date only on the first one.
     ''' </summary>
     Private Sub FRM_RelatorioCortesiasAssinadas_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            Me.txtDataInicio.Focus()
+            If Not FocoInicialAplicado Then
+                FocoInicialAplicado = True
+                Me.txtDataInicio.Focus()
+            End If
         Catch ex As Exception
 
         End Try
@@ -605,8 +610,8 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
 
                 If chkDetalhado.Checked Then
                     ColMovimento.Visible = True
-                    ColMovimento.VisibleIndex = indiceAgrupar
-                    indiceAgrupar += 1
+                    ColMovimento.VisibleIndex = indiceVisible
+                    indiceVisible += 1
                 Else
                     ColMovimento.Visible = False
                 End If
@@ -631,6 +636,8 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
     ''' </summary>
     Private Function PrintCortesiaAssinada80Col() As Boolean
         PrintCortesiaAssinada80Col = False
+        Dim PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem = Nothing
+        Dim link1 As DevExpress.XtraPrinting.PrintableComponentLink = Nothing
         Try
             If Me.GridView1.DataRowCount = 0 Then
                 FuncoesDados.MontaMsgBox("Lista sem dados!", 2, Configuracoes.Config.paf_nome)
@@ -641,8 +648,8 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
             ' block resets it on every exit.
             Cursor.Current = Cursors.WaitCursor
 
-            Dim PrintingSystem1 As New DevExpress.XtraPrinting.PrintingSystem()
-            Dim link1 As New DevExpress.XtraPrinting.PrintableComponentLink(PrintingSystem1)
+            PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem()
+            link1 = New DevExpress.XtraPrinting.PrintableComponentLink(PrintingSystem1)
 
             link1.Component = Me.GridControl2
 
@@ -688,6 +695,13 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
 
         Finally
+            If link1 IsNot Nothing Then
+                RemoveHandler link1.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
+                link1.Dispose()
+            End If
+            If PrintingSystem1 IsNot Nothing Then
+                PrintingSystem1.Dispose()
+            End If
             Cursor.Current = Cursors.Default
         End Try
 
