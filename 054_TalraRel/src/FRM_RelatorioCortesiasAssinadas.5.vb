@@ -86,7 +86,8 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
                 CarregaProdutos(True)
             End If
         Catch ex As Exception
-
+            ClassesDraveDex.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClassesDraveDex.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Sub
     Private Sub chkDetalhado_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDetalhado.CheckedChanged
@@ -272,7 +273,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
                 MontaMsgBox("Lista sem dados!", 2, ClassesDraveDex.Configuracoes.Config.paf_nome)
                 Exit Sub
             End If
-            ExportaRelatoriosTXT(GridView1, "C:\Ms\DraveDex\Relatorios\", "RelatorioProdutos" & TipoRelatorio & ".txt", "Arquivos Texto (*.txt)|*.txt", "", True)
+            ExportaRelatoriosTXT(GridView1, "C:\Ms\DraveDex\Relatorios\", "Relatorio" & TipoRelatorio & ".txt", "Arquivos Texto (*.txt)|*.txt", "", True)
         Catch ex As Exception
 
         End Try
@@ -280,7 +281,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
 
     Private Sub btnMenuTxtProdutos_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuTxtProdutos.ItemClick
         Try
-            If GridView1.DataRowCount = 0 Then
+            If GridView2.DataRowCount = 0 Then
                 MontaMsgBox("Lista sem dados!", 2, ClassesDraveDex.Configuracoes.Config.paf_nome)
                 Exit Sub
             End If
