@@ -125,7 +125,7 @@ Partial Public Class FRM_RelatorioDebitoAutomatico
 
             Figura = PictureBox1.Image
 
-            Link.PageHeaderFooter = Grafico
+            Link.PageHeaderFooter = footer
             Link.Margins.Bottom = 5
             Link.Margins.Top = 5
             Link.Margins.Left = 10
@@ -148,6 +148,10 @@ Partial Public Class FRM_RelatorioDebitoAutomatico
             Else
                 Link.ShowPreviewDialog()
             End If
+
+            RemoveHandler Link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
 
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
@@ -319,6 +323,7 @@ Partial Public Class FRM_RelatorioDebitoAutomatico
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MontaMsgErro(ex.Message, True)
         End Try
     End Sub
 
@@ -334,6 +339,7 @@ Partial Public Class FRM_RelatorioDebitoAutomatico
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MontaMsgErro(ex.Message, True)
 
         End Try
     End Sub
@@ -350,6 +356,7 @@ Partial Public Class FRM_RelatorioDebitoAutomatico
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MontaMsgErro(ex.Message, True)
 
         End Try
 
