@@ -16,6 +16,8 @@ Public Class FRM_RelatorioDescidaProdutos
 
     Dim CarregandoTela As Boolean = True
 
+    Dim FocoInicialDefinido As Boolean = False
+
     Private Sub FRM_RelatorioDescidaProdutos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             DevExpress.Skins.SkinManager.Default.RegisterAssembly(GetType(DevExpress.UserSkins.TaldaviaMisterChefSkindefault).Assembly)
@@ -363,7 +365,10 @@ Public Class FRM_RelatorioDescidaProdutos
     Private Sub FRM_RelatorioDescidaProdutos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
 
         Try
-            txtDataInicio.Focus()
+            If Not FocoInicialDefinido Then
+                FocoInicialDefinido = True
+                txtDataInicio.Focus()
+            End If
         Catch ex As Exception
         End Try
 
