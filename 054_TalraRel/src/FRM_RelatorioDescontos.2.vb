@@ -27,6 +27,8 @@ Partial Public Class FRM_RelatorioDescontos
 
 #Region "Variáveis Globais"
 
+    Private _FocoInicialDefinido As Boolean = False
+
 #End Region
 
 #Region "Controles"
@@ -563,6 +565,10 @@ Partial Public Class FRM_RelatorioDescontos
             'Mostra o Relatório
             _Link.ShowPreviewDialog()
 
+            Dim _PrintingSystem As DevExpress.XtraPrinting.PrintingSystem = _Link.PrintingSystem
+            _Link.Dispose()
+            If _PrintingSystem IsNot Nothing Then _PrintingSystem.Dispose()
+
             FrmImprime = True
 
         Catch ex As Exception
@@ -583,7 +589,10 @@ Partial Public Class FRM_RelatorioDescontos
 
     Private Sub FRM_RelatorioDescontos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            LimpaeFoco(txtDataInicio, False)
+            If _FocoInicialDefinido = False Then
+                _FocoInicialDefinido = True
+                LimpaeFoco(txtDataInicio, False)
+            End If
         Catch Ex As Exception
         End Try
     End Sub
