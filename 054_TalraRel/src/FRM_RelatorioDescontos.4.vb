@@ -35,14 +35,13 @@ Partial Public Class FRM_RelatorioDescontos
 
 
     ''' <summary>
-    ''' Print errors are swallowed, unlike the export buttons, so a failed print shows the user
-    ''' nothing.
+    ''' Print errors are shown to the user with the exception text, like the export buttons.
     ''' </summary>
     Private Sub btnMenuImprime_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuImprime.ItemClick
         Try
             FrmImprime()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
