@@ -123,6 +123,7 @@ Public Class FRM_RelatorioEstoqueGeral
             Comando = "EXEC [Proc_Rel_23_EstoqueProdutos] " & FuncoesDados.crtBooleano(ChkFornecedor.Checked) & "," & FuncoesDados.crtBooleano(chkInventario.Checked) & "," & FuncoesDados.crtBooleano(ChkInsumos.Checked) & "," & FuncoesDados.crtBooleano(ChkProcessados.Checked) & "," & FuncoesDados.crtBooleano(chkEstoqueMaiorZero.Checked) & ",'" & Replace(SelecaoLojas, "'", "''") & "'"
             FuncoesDados.Grava_Arquivo_Texto("c:\ms\misterchefnet\comando.txt", Comando)
             If FuncoesDados.CarregaGridTotalLocal(FuncoesDados.ConexaoFuncoesDados, GridControl1, Comando, Config.TemWEB) = False Then
+                Me.lblAguarde.Visible = False
                 Me.Cursor = Cursors.Default
                 Return Pode
             End If
@@ -136,6 +137,7 @@ Public Class FRM_RelatorioEstoqueGeral
             Me.Cursor = Cursors.Default
             System.Windows.Forms.Application.DoEvents()
         Catch ex As System.Exception
+            Me.lblAguarde.Visible = False
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
@@ -242,8 +244,8 @@ Public Class FRM_RelatorioEstoqueGeral
             AddHandler wwwLink1.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
             Dim pfe As New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} is the page number and {1} is the page count.
-            pfe.Content.Add("Página {0} of {1}")
+            ' [Page #] is the page number and [Pages #] is the page count.
+            pfe.Content.Add("Página [Page #] of [Pages #]")
             pfe.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim hf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pfe)
             FuncoesDados.Figura = Me.PictureBox1.Image
@@ -429,12 +431,12 @@ Public Class FRM_RelatorioEstoqueGeral
     ''' </summary>
     Private Sub chkInventario_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkInventario.CheckedChanged
         If chkInventario.Checked = True Then
+            ChkPreco.Checked = False
             ColPrecoVenda.Visible = False
             ColPrecoCompra.Visible = False
             ColQtdeMinima.Visible = False
             ColQtdeCompra.Visible = False
             ColValor.Visible = False
-            ChkPreco.Checked = False
         Else
             ColPrecoVenda.Visible = True
             ColQtdeCompra.Visible = True
@@ -464,6 +466,7 @@ Public Class FRM_RelatorioEstoqueGeral
             FuncoesDados.ExportaRelatoriosExcel(Me.GridControl1, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosEstoque.xls", "Arquivos Excel (*.xls)|*.xls")
         Catch ex As System.Exception
             Me.Cursor = Cursors.Default
+            MsgBox("Erro: " & ex.Message)
         End Try
     End Sub
 
@@ -476,6 +479,7 @@ Public Class FRM_RelatorioEstoqueGeral
             FuncoesDados.ExportaRelatoriosHTML(Me.GridView2, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosEstoque.html", "Arquivos Texto (*.html)|*.html")
         Catch ex As System.Exception
             Me.Cursor = Cursors.Default
+            MsgBox("Erro: " & ex.Message)
         End Try
     End Sub
 
@@ -488,6 +492,7 @@ Public Class FRM_RelatorioEstoqueGeral
             FuncoesDados.ExportaRelatoriosTXT(Me.GridView2, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosEstoque.txt", "Arquivos Texto (*.txt)|*.txt", "", True)
         Catch ex As System.Exception
             Me.Cursor = Cursors.Default
+            MsgBox("Erro: " & ex.Message)
         End Try
     End Sub
 
