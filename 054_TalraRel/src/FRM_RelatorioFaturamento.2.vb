@@ -440,6 +440,7 @@ Partial Public Class FRM_RelatorioFaturamento
 
     Private Sub FRM_RelatorioFaturamento_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioFaturamento_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
 
