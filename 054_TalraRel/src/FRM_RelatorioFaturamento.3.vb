@@ -319,11 +319,13 @@ Partial Public Class FRM_RelatorioFaturamento
                 GridView2.GroupSummary.Clear()
                 Exit Sub
             End If
-            ' Every column except the four text grouping fields gets a Sum group summary with two
+            ' Every column except the text grouping fields gets a Sum group summary with two
             ' decimals. Each summary is attached to the column with the same field name, so it
             ' shows under that column in group rows.
+            GridView2.GroupSummary.Clear()
             For Each Coluna In GridView2.Columns
                 If Coluna.FieldName <> "Data Caixa" And _
+                    Coluna.FieldName <> "Loja" And _
                     Coluna.FieldName <> "Caixa" And _
                     Coluna.FieldName <> "Período" And _
                     Coluna.FieldName <> "Operador" Then
@@ -380,6 +382,8 @@ Partial Public Class FRM_RelatorioFaturamento
                 FuncoesDados.MontaMsgBox("Lista sem dados !", 2, Config.paf_nome)
             End If
         Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
 
         End Try
     End Sub
