@@ -1164,7 +1164,7 @@ Partial Class FRM_RelatorioObservacoes
         Me.btnMenuExportaExcelComissoes.Caption = "Comissões"
         Me.btnMenuExportaExcelComissoes.Id = 42
         Me.btnMenuExportaExcelComissoes.ImageIndex = 2
-        Me.btnMenuExportaExcelComissoes.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F5)
+        Me.btnMenuExportaExcelComissoes.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.None)
         Me.btnMenuExportaExcelComissoes.Name = "btnMenuExportaExcelComissoes"
         '
         'btnMenuExportaExcelProdutos
@@ -1172,7 +1172,7 @@ Partial Class FRM_RelatorioObservacoes
         Me.btnMenuExportaExcelProdutos.Caption = "&Produtos"
         Me.btnMenuExportaExcelProdutos.Id = 43
         Me.btnMenuExportaExcelProdutos.ImageIndex = 2
-        Me.btnMenuExportaExcelProdutos.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F6)
+        Me.btnMenuExportaExcelProdutos.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.None)
         Me.btnMenuExportaExcelProdutos.Name = "btnMenuExportaExcelProdutos"
         '
         'btnMenuExportarHtml
