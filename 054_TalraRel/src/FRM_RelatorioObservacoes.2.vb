@@ -82,6 +82,8 @@ Partial Public Class FRM_RelatorioObservacoes
                 MarcarTodos = False
                 MarcaDesmarca()
                 GridControlLojas.DataSource = Nothing
+                CarregaLojasRelatorios(GridControlLojas)
+                Me.Cursor = Cursors.Default
                 Exit Function
             End If
 
@@ -216,7 +218,7 @@ Partial Public Class FRM_RelatorioObservacoes
 
     End Sub
 
-    Private Sub GridView1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridView1.KeyDown
+    Private Sub GridView1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridView1.KeyUp
 
         ' Both grid handlers check for rows before CarregaProdutos, since it reads the focused row
         ' of GridView1.
@@ -286,7 +288,8 @@ Partial Public Class FRM_RelatorioObservacoes
             End If
 
         Catch ex As Exception
-
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         End Try
     End Sub
 
