@@ -353,7 +353,7 @@ Public Class FRM_RelatorioProdutoAcompanhamento
         PrintRelatorio = False
         Try
             If GridView2.DataRowCount = 0 Then
-                MsgBox("Lista sem dados !", MsgBoxStyle.AbortRetryIgnore, Config.paf_nome)
+                MsgBox("Lista sem dados !", MsgBoxStyle.Information, Config.paf_nome)
                 Exit Function
             End If
             Cursor.Current = Cursors.WaitCursor
@@ -389,6 +389,9 @@ Public Class FRM_RelatorioProdutoAcompanhamento
             pcl.PrintingSystem.ShowMarginsWarning = False
             pcl.CreateDocument()
             pcl.ShowPreviewDialog()
+            Dim ps As IDisposable = pcl.PrintingSystem
+            pcl.Dispose()
+            ps.Dispose()
 
             PrintRelatorio = True
             Exit Function
@@ -542,6 +545,7 @@ Public Class FRM_RelatorioProdutoAcompanhamento
 
             Controle.DataSource = Nothing
             GridView2.ClearGrouping()
+            GridView2.GroupSummary.Clear()
 
             ' One column per distinct non-empty group that has non-composition sales in the
             ' period, sorted by name. SelecaoWhere carries the date filter and, when visible, the
