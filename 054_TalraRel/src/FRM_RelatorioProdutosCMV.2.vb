@@ -389,8 +389,8 @@ Partial Public Class FRM_RelatorioProdutosCMV
 
             ' Cria o objeto de rodapé
             Dim footer As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} and {1} are filled with the page number and the page count.
-            footer.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the page number and the page count.
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim RODAPE As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
@@ -419,6 +419,7 @@ Partial Public Class FRM_RelatorioProdutosCMV
 
     Private Sub FRM_RelatorioProdutosCMV_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCMV_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try
