@@ -5,6 +5,7 @@ Public Class FRM_RelatorioProdutosCancelados
     Dim ExpandirLojas As Boolean = True
     Dim SelecaoLojasC As String = ""
     Dim SelecaoLojas As String = ""
+    Dim FocoInicialDefinido As Boolean = False
 
 #Region " Rotinas da Pagina "
 
@@ -345,7 +346,10 @@ Public Class FRM_RelatorioProdutosCancelados
 
         Try
 
-            txtDataInicio.Focus()
+            If Not FocoInicialDefinido Then
+                FocoInicialDefinido = True
+                txtDataInicio.Focus()
+            End If
 
         Catch ex As Exception
 
