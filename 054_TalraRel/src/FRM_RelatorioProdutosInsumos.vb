@@ -23,6 +23,8 @@ Partial Public Class FRM_RelatorioProdutosInsumos
     Dim SelecaoLojas As String = ""
     'local que evita execucoes dos controles antes do carregamento da tela
     Dim CarregandoTela As Boolean = True
+    'indica se o foco inicial ja foi posto na data inicial
+    Dim FocoInicialDado As Boolean = False
 
 #Region "Configuração e Carregamento da Tela"
     Private Sub FRM_RelatorioProdutosInsumos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -328,8 +330,8 @@ Partial Public Class FRM_RelatorioProdutosInsumos
 
             'adiciona paginações
             Dim footer As New PageFooterArea()
-            ' {0} is the page number and {1} the page count.
-            footer.Content.Add("Página {0} of {1}")
+            ' [Page #] is the page number and [Pages #] the page count.
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = BrickAlignment.Center
             Dim pageHF As PageHeaderFooter = New PageHeaderFooter(Nothing, footer)
 
@@ -347,6 +349,9 @@ Partial Public Class FRM_RelatorioProdutosInsumos
 
             link.ShowPreviewDialog()
 
+            link.Dispose()
+            ps.Dispose()
+
             Return True
 
         Catch ex As Exception
@@ -360,10 +365,12 @@ Partial Public Class FRM_RelatorioProdutosInsumos
 #End Region
 
     ''' <summary>
-    ''' Runs on every repaint, so focus goes back to the start date whenever the form is painted.
+    ''' Runs on every repaint, but focus goes to the start date only on the first paint.
     ''' </summary>
     Private Sub FRM_RelatorioProdutosInsumos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            If FocoInicialDado = True Then Exit Sub
+            FocoInicialDado = True
             txtDataInicio.Focus()
         Catch ex As Exception
 
