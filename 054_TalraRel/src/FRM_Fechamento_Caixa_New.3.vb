@@ -59,7 +59,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
                 End If
             End If
 
-            ' Takes the SANGRIA DINHEIRO total off every DINHEIRO row. Totals are read back as
+            ' Takes the SANGRIA DINHEIRO total off the first DINHEIRO row only. Totals are read back as
             ' display text and parsed with c_double. If several SANGRIA DINHEIRO rows exist, each
             ' one is subtracted.
             For i As Integer = 0 To GridView2.RowCount - 1 Step 1
@@ -69,6 +69,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
                             GridView2.SetRowCellValue(i, "Total", c_double(GridView2.GetRowCellDisplayText(i, "Total")) - c_double(GridView2.GetRowCellDisplayText(j, "Total")))
                         End If
                     Next
+                    Exit For
                 End If
             Next
 
