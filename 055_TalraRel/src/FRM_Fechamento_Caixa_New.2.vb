@@ -333,7 +333,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
             End If
 
             Dim indiceTotal As Integer
-            ' Every DINHEIRO row has the total of every SANGRIA DINHEIRO row subtracted from it.
+            ' The first DINHEIRO row has the total of every SANGRIA DINHEIRO row subtracted from it.
             ' For example, DINHEIRO 500.00 with SANGRIA DINHEIRO 120.00 becomes 380.00. Totals are
             ' read back from display text through c_double, so they depend on the grid's display
             ' format.
@@ -348,6 +348,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
                             GridView2.SetRowCellValue(indiceTotal, "Total", c_double(GridView2.GetRowCellDisplayText(indiceTotal, "Total")) - c_double(GridView2.GetRowCellDisplayText(indiceSang, "Total")))
                         End If
                     Next
+                    Exit For
                 End If
             Next
 
