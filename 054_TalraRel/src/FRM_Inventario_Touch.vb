@@ -523,7 +523,7 @@ Public Class FRM_Inventario_Touch
             ' another tick start the same prompt. Finally starts it again.
             Timer2.Enabled = False
 
-            If ControleTeclado1.Tag = "Limpa Tudo" Then
+            If Convert.ToString(ControleTeclado1.Tag) = "Limpa Tudo" Then
                 If GridView2.RowCount > 0 Then
                     If MontaMsgBox("Zerar as quantidades contadas ?", 5, Configuracoes.Config.paf_nome) = MsgBoxResult.Yes Then
                         LimpaTxtProduto()

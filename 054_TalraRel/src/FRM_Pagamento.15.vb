@@ -168,7 +168,7 @@ fim:
             ' The timer stops itself while a tick runs, so the modal prompts below cannot stack up
             ' on later ticks. Finally always restarts it.
             Timer2.Enabled = False
-            If ControleTeclado1.Tag = "Limpa Tudo" Then
+            If Convert.ToString(ControleTeclado1.Tag) = "Limpa Tudo" Then
                 If ListaDetalhesTouch.Items.Count > 0 Then
 
                     Dim qSql As String

@@ -387,7 +387,7 @@ Public Class Frm_Calculadora
             Timer2.Enabled = False
             ' The keyboard asks for a full clear through its Tag. The Tag is reset first so the
             ' clear runs once per request.
-            If ControleTeclado1.Tag = "Limpa Tudo" Then
+            If Convert.ToString(ControleTeclado1.Tag) = "Limpa Tudo" Then
                 ControleTeclado1.Tag = ""
                 LimpaTudo()
             End If

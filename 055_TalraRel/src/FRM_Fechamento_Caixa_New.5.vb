@@ -149,7 +149,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
             ' later ticks. Finally turns it back on, even after an exception, which is swallowed
             ' here.
             Timer2.Enabled = False
-            If ControleTeclado1.Tag = "Limpa Tudo" Then
+            If Convert.ToString(ControleTeclado1.Tag) = "Limpa Tudo" Then
                 If GridView2.RowCount > 0 Then
                     If MsgBox("Zerar os valores apurados?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, UsarCLS.paf_nome) = MsgBoxResult.Yes Then
                         limpaTouch()

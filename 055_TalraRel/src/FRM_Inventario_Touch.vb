@@ -230,7 +230,7 @@ Public Class FRM_Inventario_Touch
             ' The timer is stopped during the tick so the modal question cannot trigger a nested
             ' tick. It is always restarted in Finally.
             Me.Timer2.Enabled = False
-            If Me.ControleTeclado1.Tag = "Limpa Tudo" Then
+            If Convert.ToString(Me.ControleTeclado1.Tag) = "Limpa Tudo" Then
                 If GridView2.RowCount > 0 Then
                     If MontaMsgBox("Zerar as quantidades contadas ?", 5, UsarCLS.paf_nome) = 6 Then
                         LimpaTxtProduto()

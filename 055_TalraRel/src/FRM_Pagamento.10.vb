@@ -264,7 +264,7 @@ FimCliente:
             ' The timer stops during the tick so a pending confirmation box can't trigger another
             ' tick. Finally restarts it even after an error.
             Timer2.Enabled = False
-            If ControleTeclado1.Tag = "Limpa Tudo" Then
+            If Convert.ToString(ControleTeclado1.Tag) = "Limpa Tudo" Then
                 ' Clearing asks for confirmation only when there are entries. The tag is reset so
                 ' the request isn't handled twice.
                 If ListaDetalhesTouch.Items.Count > 0 Then
