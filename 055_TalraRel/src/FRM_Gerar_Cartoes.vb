@@ -311,13 +311,13 @@ Public Class FRM_Gerar_Cartoes
                     Dim comandoFuncoesDados As New SqlClient.SqlCommand(comandoGeraConsumo, ConexaoFuncoesDados)
                     comandoFuncoesDados.ExecuteNonQuery()
                     If txtCodigoIngresso.Text <> "" And txtNomeIngresso.Text <> "" Then
-                        If UsarCLS.VendeProdutoMovimento(UsarCLS.ConexaoDados, False, count, UsarCLS.ConfigUsuarioCodigo, txtCodigoIngresso.Text, "1", ArmazenaPreco, "", "MESA ABERTA", "", UsarCLS.ConfigPeriodo, "", "", "", "", UsarCLS.ConfigUsuarioNome, UsarCLS.TerminalNumero, False, 1, "", "", "", False, "", "", "", "", "", False, "", False, "", UsarCLS.ConfigLoja, True, "", UsarCLS.UsandoECF, False, UsarCLS.Config_Data_Movimento_ECF, True, UsarCLS.Config_Cartao_Happy_Hour, UsarCLS.Config_Vendas_Cobrar_Servico, False, 0) = False Then : Return False : End If
+                        If UsarCLS.VendeProdutoMovimento(UsarCLS.ConexaoDados, False, count, UsarCLS.ConfigUsuarioCodigo, txtCodigoIngresso.Text, "1", ArmazenaPreco, "", "MESA ABERTA", "", UsarCLS.ConfigPeriodo, "", "", "", "", UsarCLS.ConfigUsuarioNome, UsarCLS.TerminalNumero, False, 1, "", "", "", False, "", "", "", "", "", False, "", False, "", UsarCLS.ConfigLoja, True, "", UsarCLS.UsandoECF, False, UsarCLS.Config_Data_Movimento_ECF, True, UsarCLS.Config_Cartao_Happy_Hour, UsarCLS.Config_Vendas_Cobrar_Servico, False, 0) = False Then : ConexaoFuncoesDados.Close() : Return False : End If
                     Else
                         Continue For
                     End If
                 End If
                 If CDbl2(count) = CDbl2(txtCartaoFinal.Text) Then
-                    If Not (UsarCLS.InserirAtualizaRegistro(UsarCLS.ConexaoDados, "Execute Gera_Cartoes_Encerra_Pedido " & UsarCLS.TerminalNumero, False)) Then : Return False : End If
+                    If Not (UsarCLS.InserirAtualizaRegistro(UsarCLS.ConexaoDados, "Execute Gera_Cartoes_Encerra_Pedido " & UsarCLS.TerminalNumero, False)) Then : ConexaoFuncoesDados.Close() : Return False : End If
                 End If
             Next count
             Try
