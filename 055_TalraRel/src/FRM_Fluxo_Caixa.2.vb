@@ -356,7 +356,7 @@ Partial Public Class FRM_Fluxo_Caixa
         ' columns were built. A failure on one row is shown and the loop goes on with the next.
         For I = 0 To GridViewLojas.DataRowCount - 1
             Try
-                GridView2.Columns.Remove(GridView2.Columns("Loja" & GridViewLojas.GetRowCellDisplayText(I, "Código Loja")))
+                If GridView2.Columns("Loja" & GridViewLojas.GetRowCellDisplayText(I, "Código Loja")) IsNot Nothing Then GridView2.Columns.Remove(GridView2.Columns("Loja" & GridViewLojas.GetRowCellDisplayText(I, "Código Loja")))
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try

@@ -83,7 +83,12 @@ Partial Public Class FRM_Fluxo_Caixa
 
             ' The work table must be emptied first, or rows from an earlier run would be added
             ' into this run's daily sums.
-            LimparTabelaFluxo()
+            If Not LimparTabelaFluxo() Then
+                PbAguarde.Visible = False
+                Me.Cursor = Cursors.Default
+                System.Windows.Forms.Application.DoEvents()
+                Exit Function
+            End If
             Dim DsContasAPagar As New DataSet
 
             Dim Select1 As String
@@ -170,6 +175,7 @@ Partial Public Class FRM_Fluxo_Caixa
             ComandoSQL2 = ComandoSQL2 & " (Select sum(Saldo) from [Fluxo de Caixa] Where [Data]=F.[Data]) 'Saldo'"
             ComandoSQL2 = ComandoSQL2 & " from [Fluxo de Caixa] F"
             ComandoSQL2 = ComandoSQL2 & " Group by F.[Data]"
+            ComandoSQL2 = ComandoSQL2 & " Order by F.[Data]"
 
             Grava_Arquivo_Texto("c:\ms\misterchefnet\comando.txt", ComandoSQL2)
 
