@@ -144,4 +144,41 @@ Public Class PedidoVendaTests
         Assert.True(notasMostradas, String.Join(" / ", mensagens))
     End Sub
 
+    ' Faturar from the order screen (Pedido ▸ Faturar, the order handed over): once invoiced,
+    ' the invoicing screen closes by itself with OK back to the order screen
+    <Fact>
+    Public Sub PedidoFaturadoPelaTelaDoPedidoFechaSozinho()
+        Dim numero = CInt(Ambiente.Consulta("Execute PEDIDO_INSERT 1, " & Cliente & ", 0, 0, 0, '" & Date.Today.ToString("yyyy-MM-dd") & "', NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, '" & Date.Today.ToString("yyyy-MM-dd") & "', 'ADMINISTRADOR', 1, '" & Guid.NewGuid().ToString() & "'").Rows(0)(0))
+        Ambiente.Consulta("Execute PEDIDO_ITEM_INSERT " & numero & ", 1, " & Produto1 & ", 2, 0, 0, 'ADMINISTRADOR', 1, 0, 0, NULL, NULL")
+        Ambiente.Consulta("UPDATE [pedido] SET [STATUS] = 1, [FATURA_DATA_ATUAL] = 1 WHERE [ID_PEDIDO] = " & numero & " AND [ID_LOJA] = 1 AND [SEQ_ITEM_PEDIDO] IS NULL")
+        Dim pedido = (New Pedido).ConsultarPedido(numero, 1, False, False, False)
+        Dim visualiza As New Timer With {.Interval = 200}
+        AddHandler visualiza.Tick, Sub()
+                                       Dim f = Application.OpenForms.OfType(Of FRM_Visualiza_Notas)().FirstOrDefault()
+                                       If f Is Nothing OrElse Not f.Visible OrElse Not CBool(GetType(Form).GetField("shown_raised", Flags).GetValue(f)) Then Return
+                                       visualiza.Stop()
+                                       CType(Membro(f, "btnOk"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                                   End Sub
+        visualiza.Start()
+        Dim aberta As Boolean = True
+        Dim resultado As DialogResult
+        Dim mensagens As List(Of String)
+        Try
+            mensagens = Tela.Abre(Of FRM_Faturamento)(Sub() FuncoesDados.TelaFaturarPedido(False, False, pedido),
+                Sub(t)
+                    Try
+                        Tela.Clica(t, "btnMenuFaturar")
+                        aberta = t.Visible
+                        resultado = t.DialogResult
+                    Finally
+                        t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                    End Try
+                End Sub)
+        Finally
+            visualiza.Dispose()
+        End Try
+        Assert.False(aberta, String.Join(" / ", mensagens))
+        Assert.Equal(DialogResult.OK, resultado)
+    End Sub
+
 End Class
