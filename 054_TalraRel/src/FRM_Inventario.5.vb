@@ -143,7 +143,9 @@ NomeInventario:
                 End If
             Next
             If txtCodigoInventario.Text = "" Then
-                Click_Cria_Codigo()
+                If Click_Cria_Codigo() = False Then
+                    Return False
+                End If
             Else
                 ' A form that already has a code has its previous records deleted, and the rows
                 ' are then inserted again under the same code.
