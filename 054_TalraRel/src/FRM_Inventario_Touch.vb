@@ -625,9 +625,11 @@ Public Class FRM_Inventario_Touch
         Try
 
             For x As Integer = 0 To GridView2.RowCount - 1
-                ' Only the counted quantity is set to zero. Diferença and Valor keep their values
-                ' until a new quantity is entered for the row.
+                ' The counted quantity is set to zero, and Diferença and Valor are worked out
+                ' again from it in the same order as ColocaValorTouch.
                 GridView2.SetRowCellValue(x, "Quantidade Contada", 0)
+                GridView2.SetRowCellValue(x, "Diferença", CDbl2(GridView2.GetRowCellDisplayText(x, "Quantidade Contada")) - CDbl2(GridView2.GetRowCellDisplayText(x, "Quantidade Atual")))
+                GridView2.SetRowCellValue(x, "Valor", CDbl2(GridView2.GetRowCellDisplayText(x, "Diferença")) * CDbl2(GridView2.GetRowCellDisplayText(x, "Preço Unitario")))
             Next
 
             GridView2.UpdateCurrentRow()
