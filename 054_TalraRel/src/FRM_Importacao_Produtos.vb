@@ -1131,7 +1131,7 @@ Public Class FRM_Importacao_Produtos
                     StringToAccess = "SET XACT_ABORT OFF "
                     If Not conRemoto.ExecutaComando(StringToAccess) Then Throw New Exception("Não foi possível completar a importação")
                 End If
-                StringToAccess = "SET XACT_ABORT ON "
+                StringToAccess = "SET XACT_ABORT OFF "
                 If Not conLocal.ExecutaComando(StringToAccess) Then Throw New Exception("Não foi possível completar a importação")
 
                 Try
@@ -1266,7 +1266,7 @@ Public Class FRM_Importacao_Produtos
                     StringToAccess = "SET XACT_ABORT OFF "
                     If Not conRemoto.ExecutaComando(StringToAccess) Then Throw New Exception("Não foi possível completar a importação")
                 End If
-                StringToAccess = "SET XACT_ABORT ON "
+                StringToAccess = "SET XACT_ABORT OFF "
                 If Not conLocal.ExecutaComando(StringToAccess) Then Throw New Exception("Não foi possível completar a importação")
 
                 Try
