@@ -302,6 +302,8 @@ Public Class FRM_Inventario_Touch
         Try
             For x = 0 To (Me.GridView2.RowCount - 1)
                 Me.GridView2.SetRowCellValue(x, "Quantidade Contada", 0)
+                Me.GridView2.SetRowCellValue(x, "Diferença", UsarCLS.CDbl2(Me.GridView2.GetRowCellDisplayText(x, "Quantidade Contada")) - UsarCLS.CDbl2(Me.GridView2.GetRowCellDisplayText(x, "Quantidade Atual")))
+                Me.GridView2.SetRowCellValue(x, "Valor", UsarCLS.CDbl2(Me.GridView2.GetRowCellDisplayText(x, "Diferença")) * UsarCLS.CDbl2(Me.GridView2.GetRowCellDisplayText(x, "Preço Unitario")))
             Next x
             Me.GridView2.UpdateCurrentRow()
             Me.GridView2.UpdateSummary()
