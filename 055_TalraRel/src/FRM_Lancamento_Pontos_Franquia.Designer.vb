@@ -909,7 +909,7 @@ Partial Class FRM_Lancamento_Pontos_Franquia
         Me.Col_Pontos.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
         Me.Col_Pontos.Caption = "Pontos"
         Me.Col_Pontos.DisplayFormat.FormatString = "G"
-        Me.Col_Pontos.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.Col_Pontos.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.Col_Pontos.FieldName = "Quantidade Ponto"
         Me.Col_Pontos.Name = "Col_Pontos"
         Me.Col_Pontos.OptionsColumn.AllowEdit = false
