@@ -790,7 +790,7 @@ Public Class FRM_Lancamento_Pontos_Franquia
             AddHandler Lnk.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim footerArea As New DevExpress.XtraPrinting.PageFooterArea()
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim PageHF As DevExpress.XtraPrinting.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerArea)
