@@ -381,8 +381,8 @@ ComecoNome:
             Sql = Sql & "I.[Código Estoque] "
             Sql = Sql & "FROM "
             Sql = Sql & "[Inventario Pendente] I "
-            Sql = Sql & "INNER JOIN [Estoque] E On E.[CÓDIGO PRODUTO] = I.[CÓDIGO PRODUTO]"
-            Sql = Sql & "Where "
+            Sql = Sql & "INNER JOIN [Estoque] E On E.[CÓDIGO PRODUTO] = I.[CÓDIGO PRODUTO] "
+            Sql = Sql & "Where E.[Periodicidade Inventario] = " & crtTexto(Periodo)
             Dim ds As DataSet
             ds = UsarCLS.RetornaDataSet(UsarCLS.ConexaoDados, Sql, UsarCLS.TemWEB)
             ' With no rows the grid and fields are left unchanged.
