@@ -595,8 +595,12 @@ Public Class FRM_Lanca_Produto_Cortesia_Cliente
                 SQL += "," & Formata_Texto_Dados(ConfigUsuarioNome)
 
                 ' The loop stops at the first failed call. Rows sent before it are already
-                ' recorded, and the list is left as it was.
+                ' recorded, and are removed from the list.
                 If Not (InserirAtualizaRegistro(ConexaoDados, SQL, False)) Then
+                    Dim j As Integer
+                    For j = 1 To CONTA
+                        GridView2.DeleteRow(0)
+                    Next
                     Call MontaMsgBox("Erro ao lançar produto cortesia!", 3, paf_nome)
                     Exit Function
                 End If
@@ -605,6 +609,7 @@ Public Class FRM_Lanca_Produto_Cortesia_Cliente
 
             ' The list is cleared only after every row was sent successfully.
             Call LimpaCampos()
+            Call DesbloqueiaMenus()
             Call LimpaeFoco(txtCodigoProduto, False)
 
             Me.Cursor = Cursors.Default
