@@ -164,6 +164,28 @@ Public Class EstoqueTests
         Assert.Equal({7D, 3D}, estoque.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Quantidade Estoque"))).ToArray())
     End Sub
 
+    ' Produtos ▸ Inventário: a count typed in the cell and Enter recalculate the row from the
+    ' typed count while the cell is still being edited
+    <Fact>
+    Public Sub InventarioDiferencaDaContagemDigitada()
+        Dim diferenca As Decimal = -1
+        Tela.Abre(Of FRM_Inventario)(
+            Sub() FuncoesDados.TelaInventario(False),
+            Sub(t)
+                Escreve(t, "txtGrupo", "TESTE I31 GRUPO")
+                CType(Tela.Membro(t, "btnAdicionar"), Button).PerformClick()
+                Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                grade.FocusedRowHandle = 0
+                grade.FocusedColumn = grade.Columns("Quantidade Contada")
+                grade.ShowEditor()
+                ' the count typed in the cell's editor, as the keyboard gives it
+                CType(GetType(DevExpress.XtraGrid.Views.Grid.GridView).GetField("grid", Tela.Flags).GetValue(grade), DataGridView).EditingControl.Text = "7"
+                GetType(FRM_Inventario).GetMethod("GridView2_KeyUp", Tela.Flags).Invoke(t, {grade, New KeyEventArgs(Keys.Enter)})
+                diferenca = CDec(grade.GetRowCellValue(0, "Diferença"))
+            End Sub)
+        Assert.Equal(2D, diferenca)
+    End Sub
+
     ' Produtos ▸ Inventário ▸ Inventário pendente: deleting this store's pending count leaves the
     ' pending count of the same name and date that another store keeps
     <Fact>
