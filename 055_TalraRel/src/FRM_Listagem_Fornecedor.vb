@@ -172,6 +172,8 @@ Public Class FRM_Listagem_Fornecedor
             myLink.Margins.Top = 110
             myLink.CreateDocument()
             myLink.ShowPreviewDialog()
+            myLink.PrintingSystem.Dispose()
+            myLink.Dispose()
             ret = True
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)

@@ -225,6 +225,8 @@ Public Class FRM_Listagem_Motivo_Cancelamento
             p1.CreateDocument()
 
             p1.ShowPreviewDialog()
+            p1.PrintingSystem.Dispose()
+            p1.Dispose()
 
             PrintRelatorioFRM = True
 

@@ -223,6 +223,8 @@ Public Class FRM_Listagem_Plano_Conta
             link.CreateDocument()
 
             link.ShowPreviewDialog()
+            link.Dispose()
+            printingSystem1.Dispose()
 
             PrintRelatorioFRM = True
         Catch excecao As Exception

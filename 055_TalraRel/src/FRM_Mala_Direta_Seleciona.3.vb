@@ -256,6 +256,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
             ' The dialog fills EmailAssunto, EmailTexto, EmailAnexo and EmailNomeCompleto; an
             ' empty subject is taken as a cancelled dialog.
             Obj_Gera.ShowDialog()
+            Obj_Gera.Dispose()
             Try
                 Me.Enabled = False
                 txtCodigoClienteInicial.Focus()

@@ -229,6 +229,8 @@ Partial Public Class FRM_Mala_Direta_Seleciona
             ' must be set before this call.
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
             ' The function returns False on every path, including after the preview closes.
             lRetorno = False
             GoTo Saida
@@ -333,6 +335,7 @@ Saida:
                 frmpg.txtNomeCliente.Text = GridView2.GetRowCellDisplayText(GridView2.FocusedRowHandle, "Nome Cliente")
 
                 frmpg.ShowDialog()
+                frmpg.Dispose()
                 ' The row is unticked after the modal survey closes, however it was closed. The
                 ' customer then drops out of the labels, and another double-click shows the
                 ' unticked message.
