@@ -149,7 +149,7 @@ Public Class FRM_Mala_Direta_Email
 
         End Try
     End Sub
-    Private Sub txtAssunto_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAssunto.KeyDown, txtAssunto.KeyDown, RdNomeCompleto.KeyDown, RdPrimeiroNome.KeyDown
+    Private Sub txtAssunto_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAssunto.KeyDown, txtAnexo.KeyDown, RdNomeCompleto.KeyDown, RdPrimeiroNome.KeyDown
         Try
             ' entrada via Enter funciona como se fosse via Tab 
             If e.KeyCode = Keys.Enter Then
