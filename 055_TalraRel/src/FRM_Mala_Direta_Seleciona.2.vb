@@ -279,7 +279,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
             If Me.GridView2.RowCount = 0 Then
                 MontaMsgBox("Nenhum registro encontrado!", 1, UsarCLS.paf_nome)
             Else
-                Me.GridControl1.Focus()
+                Me.GridControl2.Focus()
             End If
 
             MarcaDesmarca(True)
@@ -314,13 +314,13 @@ Partial Public Class FRM_Mala_Direta_Seleciona
                 Return
             Else
 
-                Row = Me.GridView2.GetSelectedRows()(0)
+                Row = Me.GridView2.GetSelectedRows()(0) + 1
 
-                Dim Codigo As String = Me.GridView2.GetRowCellDisplayText(CInt(Row + 1), "Código Cliente")
+                Dim Codigo As String = Me.GridView2.GetRowCellDisplayText(CInt(Row), "Código Cliente")
 
                 SelecionaRegistro(Codigo, False)
 
-                Me.GridView2.FocusedRowHandle = CInt(Row + 1)
+                Me.GridView2.FocusedRowHandle = CInt(Row)
 
             End If
 
@@ -342,11 +342,11 @@ Partial Public Class FRM_Mala_Direta_Seleciona
             Else
 
 
-                Row = Me.GridView2.GetSelectedRows()(0)
+                Row = Me.GridView2.GetSelectedRows()(0) - 1
 
-                Dim Codigo As String = Me.GridView2.GetRowCellDisplayText(CInt(Row - 1), "Código Cliente")
+                Dim Codigo As String = Me.GridView2.GetRowCellDisplayText(CInt(Row), "Código Cliente")
                 SelecionaRegistro(Codigo, False)
-                Me.GridView2.FocusedRowHandle = CInt(Row - 1)
+                Me.GridView2.FocusedRowHandle = CInt(Row)
             End If
 
         Catch Erro As Exception
