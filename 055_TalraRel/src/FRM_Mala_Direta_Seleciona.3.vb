@@ -79,7 +79,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
 
             If txtObservacao.Text <> "" Then
                 If PreparaComandoSQL <> "" Then PreparaComandoSQL = PreparaComandoSQL & " AND "
-                PreparaComandoSQL = PreparaComandoSQL & "([Observação] like '%" & EscapaAspasSQL(txtObservacao.Text) & " %')"
+                PreparaComandoSQL = PreparaComandoSQL & "([Observação] like '%" & EscapaAspasSQL(txtObservacao.Text) & "%')"
             End If
 
             If txtLojaOrigem.Text <> "" Then
@@ -263,12 +263,11 @@ Partial Public Class FRM_Mala_Direta_Seleciona
                 ' Exit Sub inside the Try still runs the Finally, so the form is re-enabled on
                 ' cancel too.
                 If EmailAssunto = "" Then Exit Sub
+                EnviarEmails()
             Catch ex As Exception
             Finally
                 Me.Enabled = True
             End Try
-
-            EnviarEmails()
         Catch ex As Exception
         Finally
         End Try
