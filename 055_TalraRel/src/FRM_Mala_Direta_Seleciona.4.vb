@@ -219,8 +219,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
             link.Margins.Top = 110
             link.Margins.Left = 10
 
-            ' The earlier bottom margin of 70 is overwritten, so 10 is the value in effect.
-            link.Margins.Bottom = 10
+            link.Margins.Right = 10
 
 
             link.Landscape = True
@@ -262,8 +261,8 @@ Saida:
                     txtDataAtividade.Enabled = False
                 End If
             End If
-            ' Each change to this box clears the other activity box.
-            chkComAtividade.Checked = False
+            ' Checking this box clears the other activity box.
+            If chkSemAtividade.Checked Then chkComAtividade.Checked = False
         Catch ex As Exception
 
         End Try
@@ -279,7 +278,7 @@ Saida:
 
                 End If
             End If
-            chkSemAtividade.Checked = False
+            If chkComAtividade.Checked Then chkSemAtividade.Checked = False
 
         Catch ex As Exception
 
