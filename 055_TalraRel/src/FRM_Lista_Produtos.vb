@@ -106,9 +106,13 @@ Public Class FRM_Lista_Produtos
             Call TrocaTextoBusca()
             Select Case TipoBusca
                 Case "Cardápio Fracionados"
-                    ' This assignment comes after the subgroup grid has already been loaded by
-                    ' Carrega_Grade, so it does not change the list shown at load.
+                    ' The subgroup grid loaded above is loaded again with only the subgroups
+                    ' that have fractional sales.
                     SelecaoBusca = "SELECT DISTINCT([Subgrupo]) FROM [Estoque] WHERE [Loja] = " & Formata_Numerico_Dados(ConfigLoja) & " AND [Não Exibir no Cardápio] = 0 AND [Permitir Venda Fracionada] = 1 ORDER BY [Subgrupo]"
+                    If Carrega_Grade(SelecaoBusca) = False Then
+                        PageLoad = False
+                        Exit Function
+                    End If
                     ColCodigo.OptionsFilter.AllowFilter = False
                     ColProduto.OptionsFilter.AllowFilter = False
                     ColPrecoCompra.OptionsFilter.AllowFilter = False
@@ -403,8 +407,10 @@ Public Class FRM_Lista_Produtos
                 If TipoBusca = "Compras" Then Filtro = " And [Produto Composto]= 0"
                 If TipoBusca = "Inventario" Then Filtro = " And ([Produto Composto] = 0 OR ([Produto Composto] = 1 AND Processado = 1))"
 
-                ' This block assigns Selecao again for indexes 0 to 4, replacing whatever the
-                ' blocks above built, so this is the query that actually runs.
+                ' Outside fractional menu mode (there only for the reference search, which that mode
+                ' does not build), this block assigns Selecao again for indexes 0 to 4, replacing
+                ' whatever the blocks above built, so this is the query that actually runs.
+                If TipoBusca <> "Cardápio Fracionados" OrElse cbTipoBusca.SelectedIndex = 4 Then
                 Select Case cbTipoBusca.SelectedIndex
                     Case 0 'Código
                         Selecao = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Código Produto]=" & Formata_Numerico_Dados(txtBuscaRapida.Text) & Filtro & " And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
@@ -417,6 +423,7 @@ Public Class FRM_Lista_Produtos
                     Case 4 'código referência
                         Selecao = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Código Referência] like '%" & txtBuscaRapida.Text.Replace("'", "''") & "%'" & Filtro & " And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
                 End Select
+                End If
             End If
 
             If CarregaGridTotalLocal(ConexaoDados, GridControl1, Selecao, TemWEB) = False Then
