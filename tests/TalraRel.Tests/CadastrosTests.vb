@@ -67,6 +67,20 @@ Public Class CadastrosTests
         Assert.Equal("ADMINISTRADOR", CStr(linha.Rows(0)(1)))
     End Sub
 
+    ' The neighbourhood list (F2 on a Bairro field): Restaurar reloads it as its load does
+    <Fact>
+    Public Sub ListaDeBairrosRestaurada()
+        Ambiente.Consulta("INSERT INTO [Bairros] ([Bairro], [Código Loja], [Código Bairro]) VALUES ('TESTE I27 JARDIM', 1, 99127)")
+        Dim mensagens = Tela.Abre(Of FRM_Lista_de_Itens_Cadastrados)(
+            Sub() FuncoesDados.TelaEscolheItem("Bairro", New TextBox),
+            Sub(t)
+                t.GetType().GetMethod("btRestaurar_Click", Tela.Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Assert.Contains("TESTE I27 JARDIM", Enumerable.Range(0, grade.DataRowCount).Select(Function(i) CStr(grade.GetRowCellValue(i, "Bairro"))))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Cadastros ▸ Clientes: a new customer with phone, address and delivery fee is saved
     <Fact>
     Public Sub ClienteNovoGravado()
