@@ -39,7 +39,7 @@ Public Class Cadastros2Tests
         Ambiente.Consulta("DELETE FROM [Mapa Resumo Local] WHERE [Nº Serie ECF] = 'TESTEI27ECF'")
         Ambiente.Consulta("DELETE FROM [IntegracaoPedidosOnline] WHERE [NomeIntegracao] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [loja_usuario] WHERE [Loja] = 99127")
-        Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] = 99127")
+        Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] IN (99127, 99128)")
         Ambiente.Consulta("DELETE FROM [Adicionais] WHERE [Código Produto] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ComboEstoque] WHERE [CodigoEstoque] BETWEEN 99127101 AND 99127109")
         Ambiente.Consulta("DELETE FROM [ComboSubgrupo] WHERE [CODIGOCOMBO] IN (SELECT [codigo] FROM [Combo] WHERE [Descricao] LIKE 'TESTE I27%')")
@@ -392,6 +392,33 @@ Public Class Cadastros2Tests
         Assert.Equal(1, linha.Rows.Count)
         Assert.Equal("TESTE I27 GRUPO", CStr(linha.Rows(0)(0)))
         Assert.Equal(CInt(linha.Rows(0)(1)), CInt(linha.Rows(0)(2)))
+    End Sub
+
+    ' Cadastros ▸ Lojas ▸ Mix ▸ Lojas: after a store with a mix is cancelled, a group added to
+    ' a store without one goes to that store's own mix, not to the first store's
+    <Fact>
+    Public Sub MixDaLojaSemMixNaoUsaOMixDaAnterior()
+        Produto(99127108, "TESTE I27 AGUA", "3")
+        Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Descrição], [Grupo], [Loja]) VALUES ('TESTE I27 GRUPO', 'GRUPO', 1)")
+        Ambiente.Consulta("INSERT INTO [Modelo_Loja] ([Id_ModeloLoja], [Codigo], [MODELOLOJA], [Descricao]) VALUES ('99127', 99127, 'TESTE I27 MIX', 'MODELO DO TESTE')")
+        Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Nome Loja], [ID_MODELOLOJA], [ID_MIX]) VALUES (99127, 'TESTE I27 LOJA', '99127', 99127)")
+        Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Nome Loja], [ID_MODELOLOJA]) VALUES (99128, 'TESTE I27 OUTRA', '99127')")
+        Ambiente.Consulta("INSERT INTO [MIX_MODELO_LOJA] ([ID_MIX], [Código Loja], [GRUPO], [Código Produto]) VALUES (99127, 99127, 'TESTE I27 GRUPO', 99127109)")
+        Dim mensagens = Tela.Abre(Of FRM_MIX_LOJA)(
+            Sub() FuncoesDados.TelaCadastroMixLoja(False, False),
+            Sub(t)
+                CType(Tela.Membro(t, "txtLoja"), Control).Text = "99127"
+                Tecla(t, "txtLoja_KeyDown", "txtLoja", Keys.Enter)
+                Tela.Clica(t, "BbMenuCancelar")
+                CType(Tela.Membro(t, "txtLoja"), Control).Text = "99128"
+                Tecla(t, "txtLoja_KeyDown", "txtLoja", Keys.Enter)
+                EscolheNaLista("Grupo", "TESTE I27 GRUPO")
+                Tela.Clica(t, "BbMenuAddGrupo")
+            End Sub)
+        Assert.Empty(mensagens)
+        Dim linha = Ambiente.Consulta("SELECT [Código Loja] FROM [MIX_MODELO_LOJA] WHERE [Código Produto] = 99127108")
+        Assert.Equal(1, linha.Rows.Count)
+        Assert.Equal(99128, CInt(linha.Rows(0)(0)))
     End Sub
 
     ' The loyalty offer's redemption (VerificaOfertaFidelidade)
