@@ -508,6 +508,21 @@ Public Class RelatoriosTests
         End Try
     End Sub
 
+    ' Relatórios ▸ Mala Direta: the customers selected by a word of their note, also one whose
+    ' note ends with it
+    <Fact>
+    Public Sub MalaDiretaSelecionaPelaObservacao()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Loja], [Deletado], [Observação]) VALUES (993248, 'TESTE I32 PEDRO', 1, 0, 'PREFERE TESTEI32VARANDA')")
+        Dim mensagens = Tela.Abre(Of FRM_Mala_Direta_Seleciona)(
+            Sub() GetType(FRM_Abertura_Principal).GetMethod("btnMenuRelatoriosMalaDireta_ItemClick", Tela.Flags).Invoke(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FRM_Abertura_Principal)), {Nothing, Nothing}),
+            Sub(t)
+                CType(Tela.Membro(t, "txtObservacao"), Control).Text = "TESTEI32VARANDA"
+                Tela.Clica(t, "btnMenuSelecionar")
+                Assert.Equal({"TESTE I32 PEDRO"}, Coluna(t, "GridView2", "Nome Cliente"))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ''' <summary>A product of the stock and its deliveries (day, quantity, bonus, value) by a supplier of the tests.</summary>
     Private Shared Sub Entregas(ByVal ParamArray entregas As String())
         Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade Compra], [Preço]) VALUES (993216, 1, 'TESTE I32 FARINHA', 'KG', 4)")
