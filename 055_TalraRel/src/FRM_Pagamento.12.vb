@@ -32,20 +32,19 @@ Partial Public Class FRM_Pagamento
                 Exit Try
             End If
 
-            ' The screen is reset before the database cancel runs. If that call then fails, the
-            ' split flag, discount and card data stay cleared even though the function returns
-            ' False.
+            If Not UsarCLS.CancelaDivideCupomGeral(UsarCLS.ConexaoDados, arzNumero) Then
+                Call MontaMsgBox("Erro ao cancelar divisão de cupons!", 3, UsarCLS.paf_nome)
+                Exit Try
+            End If
+
+            ' The screen is reset only after the database cancel succeeds. If that call fails, the
+            ' split flag, discount and card data stay as they were.
             Varios_ECF = False
             CarregouValor = False
             txtDesconto.Text = FormataPreco(0)
             txtTotal.Text = FormataPreco((C_dblCampo(txtSubtotal.Text) + C_dblCampo(txtServico.Text)) - C_dblCampo(txtDesconto.Text))
             Call CartaoDeletaTxt()
             Call FrmTroco()
-
-            If Not UsarCLS.CancelaDivideCupomGeral(UsarCLS.ConexaoDados, arzNumero) Then
-                Call MontaMsgBox("Erro ao cancelar divisão de cupons!", 3, UsarCLS.paf_nome)
-                Exit Try
-            End If
 
             If Licenca_TEF = True Then
                 Call MontaMsgBox("A divisão de cupons foi cancelada com sucesso!" & Chr(13) & "Caso alguma transação de TEF tenha sido efetuada cancele-a pelo software gerencial!", 1, UsarCLS.paf_nome)
