@@ -433,7 +433,7 @@ Partial Public Class FRM_Pagamento_Parcelas
 calculaLoop:
             ValorParcela = CDblMister(ValorConta) / CDblMister(NumeroLinhasVisivel)
 
-            If CDblMister(ValorParcela) * CDblMister(NumeroLinhasVisivel) <> CDblMister(ValorConta) Then
+            If Math.Round(CDblMister(ValorParcela), 2) * CDblMister(NumeroLinhasVisivel) <> CDblMister(ValorConta) Then
                 Contador = Contador + 1
                 ValorConta = CDblMister(ValorConta) - 1
                 GoTo calculaLoop
