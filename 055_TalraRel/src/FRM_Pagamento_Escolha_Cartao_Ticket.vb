@@ -167,7 +167,7 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
 
             ListViewObs.Items.Clear()
 
-            Dim sqlconexao As New SqlConnection(ConexaoFuncoesDados)
+            Using sqlconexao As New SqlConnection(ConexaoFuncoesDados)
 
             ' The command is the procedure name, the store code and an empty second argument.
             ' Selection calls the same card procedure with the card code in that second position
@@ -189,6 +189,7 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
                 End If
 
             Loop
+            End Using
 
             Try
                 ' Preselecting the first row lets Enter or F2 continue without a click. On an
