@@ -44,7 +44,7 @@ Partial Public Class FRM_Pedido
         ' Widths above 820 fit the column to the spare width past 1030. For example, width 1130
         ' gives 225. Narrower widths use 800 as the base, so 800 gives 125.
         If Me.Width > 820 Then
-            Me.ColunaProduto.Width = 125 + (Me.Width - 1030)
+            Me.ColunaProduto.Width = Math.Max(125, 125 + (Me.Width - 1030))
         Else
             Me.ColunaProduto.Width = 125 + (Me.Width - 800)
         End If
