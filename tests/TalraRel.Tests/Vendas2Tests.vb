@@ -123,6 +123,60 @@ Public Class Vendas2Tests
         Assert.Contains("8,50", troco)
     End Sub
 
+    ' On the counter sale's payment, Enter in the card field left empty passes on to the
+    ' ticket field
+    <Fact>
+    Public Sub BalcaoPagamentoCartaoVazioPassaAoTicket()
+        Tela.Pdv(Caixa)
+        ComCLS.FrmVenda = "Balcão"
+        Dim foco As String = "não abriu"
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.OfType(Of FRM_Pagamento)().Where(Function(x) x.Visible).ToList()
+                                         relogio.Stop()
+                                         CType(Membro(f, "txtCartao"), Control).Text = ""
+                                         f.GetType().GetMethod("txtCartao_KeyDown", Flags).Invoke(f, {Nothing, New KeyEventArgs(Keys.Enter)})
+                                         foco = CStr(Membro(f, "ObjFoco"))
+                                         f.GetType().GetField("AllowClose", Flags).SetValue(f, True)
+                                         f.Close()
+                                     Next
+                                 End Sub
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
+            Sub(t)
+                Dim digita = Sub(texto As String)
+                                 If texto IsNot Nothing Then CType(Membro(t, "txtInputDado"), Control).Text = texto
+                                 If texto <> "" AndAlso CType(Membro(t, "lblOperacoes"), Control).Text = "Código" Then t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
+                                 t.AnalisaEnter(False)
+                                 Application.DoEvents()
+                             End Sub
+                Try
+                    digita(CStr(Produto1))
+                    digita(Nothing)
+                    relogio.Start()
+                    digita("")
+                Finally
+                    relogio.Dispose()
+                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Assert.True(foco = "TICKET", foco & ": " & String.Join(" / ", mensagens))
+    End Sub
+
+    ' A cheque in instalments (Cheque on the payment with its number of instalments):
+    ' 101,00 over eight cheques is shared out in cents, the instalments adding up to the total
+    <Fact>
+    Public Sub ChequeEmOitoParcelasSomaOTotal()
+        Dim parcelas As New List(Of Decimal)
+        Dim mensagens = Tela.Abre(Of FRM_Pagamento_Parcelas)(Sub() FuncoesDados.TelaParcelasPagamento("101,00", "8"),
+            Sub(t)
+                For i = 1 To 8
+                    parcelas.Add(FuncoesDados.C_decCampo(CType(Membro(t, "txtValor" & i), Control).Text))
+                Next
+            End Sub)
+        Assert.True(parcelas.Count = 8, String.Join(" / ", mensagens))
+        Assert.Equal(101D, parcelas.Sum())
+    End Sub
+
     ' The online sales view (Manutenção ▸ Vendas On Line ▸ Balcão) lists the terminal
     ' with a counter sale open and, chosen, its items' total
     <Fact>
