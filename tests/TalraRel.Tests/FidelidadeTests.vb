@@ -325,6 +325,32 @@ Public Class FidelidadeTests
         Assert.Equal(25D, CDec(Ambiente.Consulta("SELECT CAST([Pontos] AS decimal(18,4)) FROM [Clientes] WHERE [Código Cliente] = " & Cliente).Rows(0)(0)))
     End Sub
 
+    ' The payment's customer chooser (Fidelidade), adding with Enter turned off: the customer's
+    ' code and Enter in the search box show him, and a second Enter there takes him
+    <Fact>
+    Public Sub FidelidadeClienteTomadoNoSegundoEnter()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Telefone], [Nome Cliente], [Fidelidade], [Pontos], [Desconto]) VALUES (" & Cliente & ", 1, '1133996430', 'TESTE FIDELIDADE', 1, '40', 0)")
+        Config.Config_Controle_Adicionar_Cliente_Assinada_com_Tecla_Enter = False
+        FuncoesDados.ModuloClienteCodigo = ""
+        Dim tomado As Boolean
+        Dim mensagens = Tela.Abre(Of FRM_Pagamento_Escolha_Cliente)(Sub() tomado = FuncoesDados.TelaSelecionaClientePagamento("Fidelidade", "10,00"),
+            Sub(t)
+                Dim busca = CType(Membro(t, "txtBusca"), TextBox)
+                CType(Membro(t, "cboPesquisa"), DevExpress.XtraEditors.ComboBoxEdit).SelectedIndex = 0
+                busca.Text = CStr(Cliente)
+                busca.Focus()
+                For Each vez In {1, 2}
+                    ' Enter reaches the search box only while it is enabled and has the focus
+                    Application.DoEvents()
+                    If busca.Enabled AndAlso busca.Focused Then t.GetType().GetMethod("txtBusca_KeyDown", Flags).Invoke(t, {busca, New KeyEventArgs(Keys.Enter)})
+                Next
+                ' the chooser closes only on a customer taken: let the test's close through
+                t.GetType().GetField("CloseAllowFRM", Flags).SetValue(t, True)
+            End Sub)
+        Assert.True(tomado, String.Join(" / ", mensagens))
+        Assert.Equal(CStr(Cliente), FuncoesDados.ModuloClienteCodigo)
+    End Sub
+
     ' A closed receipt's points (its items' points times their quantities) credited to
     ' its loyalty customer, as the end of a payment does (054's driver's receipt calls it so); a
     ' customer not in the loyalty programme gets none
