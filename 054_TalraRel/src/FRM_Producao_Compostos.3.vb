@@ -205,7 +205,7 @@ Partial Public Class FRM_Producao_Compostos
 
             Figura = PictureBox1.Image
 
-            PCL.PageHeaderFooter = HeaderBrickGr
+            PCL.PageHeaderFooter = PageHeaderFooter
             PCL.Margins.Bottom = 70
             PCL.Margins.Top = 110
             PCL.Margins.Left = 10
@@ -223,6 +223,10 @@ Partial Public Class FRM_Producao_Compostos
             Else
                 PCL.ShowPreviewDialog()
             End If
+
+            Dim PS As DevExpress.XtraPrinting.PrintingSystem = PCL.PrintingSystem
+            PCL.Dispose()
+            PS.Dispose()
 
             PrintProducaoProduto = False
 
