@@ -26,8 +26,6 @@ Public Class FRM_PesquisaMarketing
     End Function
     Private Sub LimpaCampos()
         Try
-            txtCodigoCliente.Text = ""
-            txtNomeCliente.Text = ""
             txtNota.Text = ""
             txtComentario.Text = ""
         Catch ex As Exception
@@ -68,7 +66,7 @@ Public Class FRM_PesquisaMarketing
         End Try
     End Sub
     Public Function GravarPesquisa() As Boolean
-        Dim Passou As Boolean = False
+        Passou = False
         UsarCLS.RotinaErro = "InsertDivideECF"
         If txtNota.Text = "" Then
             MsgBox("Nota em branco !", MsgBoxStyle.Information, UsarCLS.paf_nome)
