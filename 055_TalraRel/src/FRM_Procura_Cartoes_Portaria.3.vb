@@ -175,6 +175,7 @@ Partial Public Class FRM_Procura_Cartoes_Portaria
                             ModuloClienteLoja = GridView2.GetRowCellDisplayText(b, "Loja Cliente")
                             If PropertyCalculaNumero(GridView2.GetRowCellDisplayText(b, "Cartão"), txtSubtotal, txtServico, txtDesconto, txtTotal, txtNumeroItens, UsarCLS.FrmVenda, txtTaxaEntrega, 0) = False Then
                                 MsgBox("Erro ao calcular o total do cartao: " & GridView2.GetRowCellDisplayText(b, "Cartão"), MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, UsarCLS.paf_nome)
+                                UsarCLS.StatusNumeroDelete(UsarCLS.ConexaoDados, GridView2.GetRowCellDisplayText(b, "Cartão"), UsarCLS.TerminalNumero, UsarCLS.FrmVenda, False)
                                 Exit Function
                             End If
 
@@ -223,6 +224,7 @@ Partial Public Class FRM_Procura_Cartoes_Portaria
                             ' the card was settled.
                             If PedidoRecebidoOk = False Then
                                 MsgBox("Erro ao efetuar baixa do cartao: " & GridView2.GetRowCellDisplayText(b, "Cartão"), MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, UsarCLS.paf_nome)
+                                UsarCLS.StatusNumeroDelete(UsarCLS.ConexaoDados, GridView2.GetRowCellDisplayText(b, "Cartão"), UsarCLS.TerminalNumero, UsarCLS.FrmVenda, False)
                                 Exit Function
                             End If
                         End If
