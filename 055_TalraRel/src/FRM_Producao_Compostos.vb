@@ -521,6 +521,7 @@ Partial Public Class FRM_Producao_Compostos
                             MsgBox("Erro ao gravar no banco o produto do código (" & CodigoProduto & ") !", MsgBoxStyle.Critical, UsarCLS.paf_nome)
                             Exit Try
                         End If
+                        DataSet_Producao.Tables(0).Rows(Itens).Item("Código Transferencia") = CodigoTransferencia
                     End If
                 Next Itens
 
