@@ -113,6 +113,7 @@ Public Class FRM_Recebimento_Motoqueiro
             Dim Forma, TaxaEntrega, ValorPgto, Desconto As String
 
             For Contador = 0 To DSGrade.Tables(0).Rows.Count - 1
+                ValorPgto = Nothing : TaxaEntrega = Nothing : Desconto = Nothing : Forma = Nothing
                 If Not IsDBNull(DSGrade.Tables(0).Rows(Contador).Item("Subtotal")) Then
                     ValorPgto = DSGrade.Tables(0).Rows(Contador).Item("Subtotal")
                 End If
@@ -528,6 +529,7 @@ Public Class FRM_Recebimento_Motoqueiro
                         Rst = Now
                     End If
 
+                    cheque = Nothing : dinheiro = Nothing : cartao1 = Nothing : ticket1 = Nothing : contravale = Nothing : assinada = Nothing : cortesia = Nothing
                     If Pagamento = "DINHEIRO" Then
                         dinheiro = Valor
                     ElseIf Pagamento = "CHEQUE" Then
