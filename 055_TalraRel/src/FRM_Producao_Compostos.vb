@@ -215,6 +215,9 @@ Partial Public Class FRM_Producao_Compostos
                 End If
                 Status = False
             End With
+            Dim PS As DevExpress.XtraPrinting.PrintingSystem = PcLink.PrintingSystem
+            PcLink.Dispose()
+            PS.Dispose()
 
         Catch ex As System.Exception
             UsarCLS.MontaMsgErro(ex.Message, True)

@@ -294,6 +294,10 @@ Partial Public Class FRM_RelatorioBalancete
             ComparacaoComponent.CreateDocument()
             ComparacaoComponent.ShowPreviewDialog()
 
+            Dim printingSystemUsado As PrintingSystem = ComparacaoComponent.PrintingSystem
+            ComparacaoComponent.Dispose()
+            printingSystemUsado.Dispose()
+
             PrintRelatorioBalancete = True
 
         Catch ex As Exception
