@@ -523,6 +523,34 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Relatórios ▸ Mala Direta, a marked customer's survey (opened as the grid's double-click
+    ' opens it): its score, saved after Cancela Tudo, is still the customer's
+    <Fact>
+    Public Sub MalaDiretaPesquisaDepoisDeCancelaTudo()
+        Ambiente.Consulta("DELETE FROM [Pesquisa Telemarketing] WHERE [Comentário] = 'TESTE I32 PESQUISA'")
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_PesquisaMarketing)(
+                Sub()
+                    Dim pesquisa As New FRM_PesquisaMarketing
+                    CType(Tela.Membro(pesquisa, "txtCodigoCliente"), Control).Text = "993248"
+                    CType(Tela.Membro(pesquisa, "txtNomeCliente"), Control).Text = "TESTE I32 MARIA"
+                    pesquisa.ShowDialog()
+                End Sub,
+                Sub(t)
+                    Tela.Clica(t, "btnMenuCancelaTudo")
+                    CType(Tela.Membro(t, "txtNota"), Control).Text = "8"
+                    CType(Tela.Membro(t, "txtComentario"), Control).Text = "TESTE I32 PESQUISA"
+                    Tela.Clica(t, "btnMenuContinuar")
+                End Sub)
+            Dim salvas = Ambiente.Consulta("SELECT [Código Cliente], [Nota] FROM [Pesquisa Telemarketing] WHERE [Comentário] = 'TESTE I32 PESQUISA'")
+            Assert.True(salvas.Rows.Count = 1, String.Join(" / ", mensagens))
+            Assert.Equal(993248, CInt(salvas.Rows(0)(0)))
+            Assert.Equal(8D, CDec(salvas.Rows(0)(1)))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Pesquisa Telemarketing] WHERE [Comentário] = 'TESTE I32 PESQUISA'")
+        End Try
+    End Sub
+
     ''' <summary>A product of the stock and its deliveries (day, quantity, bonus, value) by a supplier of the tests.</summary>
     Private Shared Sub Entregas(ByVal ParamArray entregas As String())
         Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade Compra], [Preço]) VALUES (993216, 1, 'TESTE I32 FARINHA', 'KG', 4)")
