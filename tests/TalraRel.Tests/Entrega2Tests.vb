@@ -145,6 +145,30 @@ Public Class Entrega2Tests
         End Try
     End Sub
 
+    ' Recebimento por Entregador: the driver's code lists his orders, each with the amount to
+    ' collect; an order with no fee or discount is not given those of the order before it
+    <Fact>
+    Public Sub RecebimentoDoEntregadorValorPorPedido()
+        Ambiente.Consulta("INSERT INTO [pedido] ([Codigo], [Loja], [Código Cliente], [Subtotal], [Taxa Entrega], [Desconto], [SubtotalCupom], [Forma Pagamento]) VALUES " &
+                          "(99902, 1, 1, 50, '5', 2, 50, 'DINHEIRO'), (99902, 1, 2, 30, NULL, NULL, 30, 'DINHEIRO')")
+        Try
+            Dim valores As New Dictionary(Of Integer, Decimal)
+            Dim mensagens = Tela.Abre(Of FRM_Recebimento_Motoqueiro)(Sub() FuncoesDados.TelaRec_Entregador(""),
+                Sub(t)
+                    CType(Tela.Membro(t, "txtCodigo"), Control).Text = "99902"
+                    t.GetType().GetMethod("BuscaEntregador", Tela.Flags).Invoke(t, Nothing)
+                    Dim vista = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                    For i = 0 To vista.DataRowCount - 1
+                        valores(CInt(vista.GetRowCellValue(i, "Código Cliente"))) = CDec(vista.GetRowCellValue(i, "Subtotal"))
+                    Next
+                End Sub)
+            Assert.True(valores.Count = 2, String.Join(" / ", mensagens))
+            Assert.Equal(30D, valores(2))
+        Finally
+            Ambiente.Consulta("DELETE FROM [pedido] WHERE [Codigo] = 99902")
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>
