@@ -396,9 +396,13 @@ namespace DevExpress.XtraGrid.Views.Base
         public void EndSort() => Bind();
     }
 
+    // As in DevExpress, a key whose KeyDown handler set Handled does not move the focus (Mono's
+    // DataGridView moves it anyway).
+    class KeyGrid : DataGridView { protected override bool ProcessDataGridViewKey(KeyEventArgs e) => e.Handled || base.ProcessDataGridViewKey(e); }
+
     public class ColumnView : BaseView
     {
-        internal readonly DataGridView grid = new DataGridView
+        internal readonly DataGridView grid = new KeyGrid
         {
             Dock = DockStyle.Fill, AutoGenerateColumns = false, AllowUserToAddRows = false, AllowUserToDeleteRows = false,
             SelectionMode = DataGridViewSelectionMode.FullRowSelect, MultiSelect = false, BackgroundColor = SystemColors.Window,
