@@ -111,6 +111,20 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 20, Compras de Produtos (Pedidos Entregues): the delivery date shows as a date
+    <Fact>
+    Public Sub Relatorio20MostraADataDeEntrega()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade Compra], [Preço]) VALUES (993220, 1, 'TESTE REL2 FARINHA', 'KG', 9)")
+        Ambiente.Consulta("INSERT INTO [Pedidos Compras Entregues] ([CÓDIGO PRODUTO], [Loja], [Fornecedor], [Deletado], [Data Entrega], [Nº Pedido], [NF], [Quantidade Entregue], [Preço], [Valor]) VALUES (993220, 1, 'TESTE REL2 MOINHO', 0, '" & Dia & "', 993220, '5501', 10, 4, 40)")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasProdutosPedidoEntregue)("20",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Fornecedor", "TESTE REL2 MOINHO")
+                Assert.Equal(CDate(Dia).ToShortDateString(), CType(Tela.Membro(t, "GridView2"), GridView).GetRowCellDisplayText(l.Single(), "Data Entrega"))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Report 84, Produtos Happy Hour por Hora: the happy-hour sales of the period by hour of
     ' the chosen subgroups; not a sale out of happy hour
     <Fact>
@@ -473,6 +487,36 @@ Public Class Relatorios2Tests
                 Assert.Empty(Linhas(t, "GridView1", "Nome Produto", "TESTE REL2 TOMATE"))
             End Sub)
         Assert.Empty(mensagens)
+    End Sub
+
+    ' Report 25, Produtos Compostos e Processados: a compound clicked with two stores ticked
+    ' unticks them, and the store list stays to tick one again
+    <Fact>
+    Public Sub Relatorio25DuasLojasMantemAListaDeLojas()
+        Licenca_Multilojas = True
+        Licenca_Multilojas_QTDE = 10
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Produto Composto], [Processado], [Preço Venda]) VALUES (993225, 1, 'TESTE REL2 MOLHO', 1, 1, 9)")
+        Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Nome Loja]) VALUES (99325, 'TESTE REL2 LOJA')")
+        Ambiente.Consulta("INSERT INTO [loja_usuario] ([usuario], [Loja]) VALUES (" & Configuracoes.Config.ConfigUsuarioCodigo & ", 99325)")
+        Try
+            Dim mensagens = AbreRelatorio(Of FRM_RelatorioComposicoes)("25",
+                Sub(t)
+                    Dim lojas = CType(Tela.Membro(t, "GridView5"), GridView)
+                    Dim loja = Function(codigo As Integer) Enumerable.Range(0, lojas.DataRowCount).Single(Function(i) CInt(lojas.GetRowCellValue(i, "Código Loja")) = codigo)
+                    lojas.SetRowCellValue(loja(1), "Marcar", True)
+                    CType(Tela.Membro(t, "btFiltrar"), Control).GetType().GetMethod("PerformClick").Invoke(Tela.Membro(t, "btFiltrar"), Nothing)
+                    Application.DoEvents()
+                    CType(Tela.Membro(t, "GridView1"), GridView).FocusedRowHandle = Linhas(t, "GridView1", "Nome Produto", "TESTE REL2 MOLHO").Single()
+                    lojas.SetRowCellValue(loja(99325), "Marcar", True)
+                    t.GetType().GetMethod("GridView1_Click", Tela.Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                    Application.DoEvents()
+                    Assert.Equal(2, lojas.DataRowCount)
+                End Sub)
+            Assert.Equal({"É permitido apenas uma loja por vez."}, mensagens)
+        Finally
+            Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] = 99325")
+            Ambiente.Consulta("DELETE FROM [loja_usuario] WHERE [Loja] = 99325")
+        End Try
     End Sub
 
     ' Report 41, Listagem de Inventário: a stock count of the period with what was counted,
