@@ -239,6 +239,31 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 29, Consumo de Clientes: the Down arrow in the customer list shows the receipts
+    ' of the customer it moves to
+    <Fact>
+    Public Sub Relatorio29SetaParaBaixoMostraOsCuponsDoCliente()
+        For Each cliente In {993331, 993332, 993333}
+            Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente]) VALUES (" & cliente & ", 1, 'TESTE REL3 CLIENTE " & cliente & "')")
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Loja], [Data Caixa], [Composição], [Código Cliente], [Loja Cliente], [Quantidade], [Preço], [Nº Cupom]) VALUES (993329, 'TESTE REL3 TAPIOCA', 1, '" & Dia & "', 0, " & cliente & ", 1, 1, 5, " & cliente & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioConsumoClientes)("29",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim clientes = CType(Tela.Membro(t, "GridView1"), GridView)
+                clientes.FocusedRowHandle = 0
+                ' the key as the grid gets it: its KeyDown, then the grid's own move
+                Dim grade = CType(GetType(DevExpress.XtraGrid.Views.Base.ColumnView).GetField("grid", Tela.Flags).GetValue(clientes), DataGridView)
+                GetType(DataGridView).GetMethod("OnKeyDown", Tela.Flags).Invoke(grade, {New KeyEventArgs(Keys.Down)})
+                Application.DoEvents()
+                Assert.Equal(1, clientes.FocusedRowHandle)
+                Dim cupons = CType(Tela.Membro(t, "GridView7"), GridView)
+                Assert.Equal(1, cupons.DataRowCount)
+                Assert.Equal(CLng(clientes.GetRowCellValue(1, "Código Cliente")), CLng(cupons.GetRowCellValue(0, "Nº Cupom")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Report 28, Contas Assinadas: a customer's signed-tab account in the period, detailed:
     ' its balance brought forward, its credits and its debits
     <Fact>
