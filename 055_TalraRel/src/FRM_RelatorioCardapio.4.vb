@@ -175,9 +175,9 @@ SelecaoLojaC_OK:
 
             UsarCLS.EmBranco(arzDataUmRelatorio)
             UsarCLS.EmBranco(arzDataDoisRelatorio)
-            ' Built from UsarCLS.ConfigLoja, not from SelecaoLojaC, and padded to two digits:
+            ' Built from the chosen store, SelecaoLojaC, and padded to two digits:
             ' store 3 gives "LJ03". It is used in export file names and in the preview title.
-            ArmazenaLojaExporta = "LJ" & CDbl(UsarCLS.ConfigLoja).ToString("00")
+            ArmazenaLojaExporta = "LJ" & CDbl(crtNumero(SelecaoLojaC)).ToString("00")
             ' Slashes are removed from the short date so it can go into a file name, e.g.
             ' dd/mm/yyyy becomes DTddmmyyyy.
             ArmazenaDataExporta = "DT" & Replace(Now.ToShortDateString, "/", "")
