@@ -646,9 +646,9 @@ Partial Class FRM_RelatorioComissoes
         Me.ColProduto.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.False
         Me.ColProduto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.True
         Me.ColProduto.OptionsColumn.ReadOnly = True
-        Me.ColProduto.SummaryItem.DisplayFormat = "{0:n2}"
-        Me.ColProduto.SummaryItem.FieldName = "Cheque"
-        Me.ColProduto.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Me.ColProduto.SummaryItem.DisplayFormat = "{0:n0}"
+        Me.ColProduto.SummaryItem.FieldName = "Nome Produto"
+        Me.ColProduto.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Count
         Me.ColProduto.Visible = True
         Me.ColProduto.VisibleIndex = 1
         Me.ColProduto.Width = 245
@@ -992,7 +992,7 @@ Partial Class FRM_RelatorioComissoes
         Me.GridView1.GroupCount = 3
         Me.GridView1.GroupPanelText = "Arraste a Coluna aqui para Agrupar."
         Me.GridView1.GroupRowHeight = 0
-        Me.GridView1.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantidade", Nothing, "{0:n2}")})
+        Me.GridView1.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Total", Nothing, "{0:n2}")})
         Me.GridView1.Name = "GridView1"
         Me.GridView1.OptionsMenu.EnableGroupPanelMenu = False
         Me.GridView1.OptionsNavigation.UseTabKey = False

@@ -501,8 +501,8 @@ Private Sub GridView1_EndGrouping(ByVal sender As Object, ByVal e As System.Even
             ' CreatePageHeaderArea.
             AddHandler printableComponentLink.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim pageFooterArea As New PageFooterArea()
-            ' XtraPrinting fills {0} with the page number and {1} with the page count.
-            pageFooterArea.Content.Add("Página {0} of {1}")
+            ' XtraPrinting fills [Page #] with the page number and [Pages #] with the page count.
+            pageFooterArea.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea.LineAlignment = BrickAlignment.Near
             Dim pfha As New PageHeaderFooter(Nothing, pageFooterArea)
 

@@ -50,13 +50,13 @@ Partial Public Class FRM_RelatorioComissoes
             AddHandler MyLink.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             headerText = New PageFooterArea()
-            headerText.Content.Add("Página {0} of {1}")
+            headerText.Content.Add("Página [Page #] of [Pages #]")
             headerText.LineAlignment = BrickAlignment.Near
 
             objHdr = New PageHeaderFooter(Nothing, headerText)
             Figura = CType(PictureBox1.Image, Bitmap)
 
-            MyLink.PageHeaderFooter = brickGraph
+            MyLink.PageHeaderFooter = objHdr
             MyLink.Margins.Bottom = 70
             MyLink.Margins.Top = 100
             MyLink.CreateDocument()

@@ -40,11 +40,12 @@ Partial Public Class FRM_RelatorioComissoes
             Me.ColNomeAtendente.Visible = False
             Grupo = Grupo + 1
 
-            If Me.ChkData.Checked = True Then
-                Me.ColDataCaixa.Visible = True
-                Me.ColDataCaixa.GroupIndex = Grupo
-                Me.ColDataCaixa.Group()
-                Me.ColDataCaixa.Visible = False
+            Dim DataProdutoCol As DevExpress.XtraGrid.Columns.GridColumn = Me.GridView2.Columns(Me.ColDataCaixa.FieldName)
+            If Me.ChkData.Checked = True AndAlso DataProdutoCol IsNot Nothing Then
+                DataProdutoCol.Visible = True
+                DataProdutoCol.GroupIndex = Grupo
+                DataProdutoCol.Group()
+                DataProdutoCol.Visible = False
                 Grupo = Grupo + 1
             End If
 
