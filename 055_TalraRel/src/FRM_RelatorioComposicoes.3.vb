@@ -131,6 +131,8 @@ Partial Public Class FRM_RelatorioComposicoes
             Application.DoEvents()
             Return True
         Catch ex As System.Exception
+            Me.PbAguarde.Visible = False
+            Me.Cursor = System.Windows.Forms.Cursors.Default
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
         End Try
@@ -192,6 +194,8 @@ Partial Public Class FRM_RelatorioComposicoes
             ' Pressing Enter, Up or Down reloads the ingredients of the focused composite; other
             ' keys leave the ingredient grid unchanged.
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up Then
+                If e.KeyCode = Keys.Down Then Me.GridView1.MoveNext() : e.Handled = True
+                If e.KeyCode = Keys.Up Then Me.GridView1.MovePrev() : e.Handled = True
                 CarregaProdutos(True)
             End If
         End If
@@ -224,14 +228,17 @@ Partial Public Class FRM_RelatorioComposicoes
                     End If
                 Next
             End If
+            If strLoja = "" Then
+                MsgBox("Escolha alguma loja !", MsgBoxStyle.Exclamation, FuncoesDados.UsarCLS.paf_nome)
+                Exit Sub
+            End If
 
             If Individual = True Then
                 ' The selection check runs after strLoja has been read. When it fails, the stores
-                ' are unchecked, the store grid is unbound and no query is sent.
+                ' are unchecked and no query is sent.
                 If FuncoesDados.VerificaUmaLojaSelecionada(GridView5) = False Then
                     MarcarTodos = False
                     MarcaDesmarca()
-                    Me.GridControlLojas.DataSource = Nothing
                     Exit Sub
                 Else
 
@@ -271,7 +278,8 @@ Partial Public Class FRM_RelatorioComposicoes
             End If
 
         Catch ex As Exception
-
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
     Private Sub GridView1_RowUpdated(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles GridView1.RowUpdated
