@@ -271,7 +271,7 @@ Partial Public Class FRM_RelatorioComprasFornecedoresMensal
             footer.LineAlignment = BrickAlignment.Far
             header = New PageHeaderFooter(Nothing, footer)
             Figura = PictureBox1.Image
-            P.PageHeaderFooter = content
+            P.PageHeaderFooter = header
 
             ' Margins are in hundredths of an inch: 0.7 inch at the bottom and 1.1 inch at the top
             ' for the header area.
@@ -512,6 +512,7 @@ Partial Public Class FRM_RelatorioComprasFornecedoresMensal
         ' EXECUTA COMANDO
 
         If CarregaGridTotalLocal(ConexaoFuncoesDados, GridControl2, StrComando, UsarCLS.TemWEB) = False Then
+            PbAguarde.Visible = False
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Exit Function
         End If
