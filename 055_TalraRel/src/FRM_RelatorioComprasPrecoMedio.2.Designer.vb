@@ -486,8 +486,8 @@ Partial Class FRM_RelatorioComprasPrecoMedio
     Me.ColProduto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
     Me.ColProduto.OptionsColumn.ReadOnly = True
     Me.ColProduto.SummaryItem.DisplayFormat = "{0:n2}"
-    Me.ColProduto.SummaryItem.FieldName = "Cheque"
-    Me.ColProduto.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+    Me.ColProduto.SummaryItem.FieldName = "Nome Produto"
+    Me.ColProduto.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.None
     Me.ColProduto.Visible = True
     Me.ColProduto.VisibleIndex = 1
     Me.ColProduto.Width = 389

@@ -135,6 +135,7 @@ Partial Public Class FRM_RelatorioComprasPrecoMedio
             Call Grava_Arquivo_Texto("c:\ms\sellerionet\comando.txt", xComando)
             If CarregaGridTotalLocal(ConexaoFuncoesDados, GridControl1, xComando, UsarCLS.TemWEB) = False Then
                 Me.Cursor = Cursors.Default
+                PbAguarde.Visible = False
                 Exit Function
             End If
             Me.Cursor = Cursors.Default
@@ -277,6 +278,8 @@ Partial Public Class FRM_RelatorioComprasPrecoMedio
 
             link1.CreateDocument()
             link1.ShowPreviewDialog()
+            link1.Dispose()
+            ps.Dispose()
 
         Catch ex As Exception
 
@@ -421,6 +424,7 @@ Partial Public Class FRM_RelatorioComprasPrecoMedio
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MsgBox("Erro: " & ex.Message)
         End Try
     End Sub
 
@@ -437,6 +441,7 @@ Partial Public Class FRM_RelatorioComprasPrecoMedio
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MsgBox("Erro: " & ex.Message)
         End Try
     End Sub
 
