@@ -501,9 +501,9 @@ Partial Public Class FRM_RelatorioComprasProdutos
         Me.ColProduto.OptionsColumn.AllowEdit = False
         Me.ColProduto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
         Me.ColProduto.OptionsColumn.ReadOnly = True
-        Me.ColProduto.SummaryItem.DisplayFormat = "{0:n2}"
-        Me.ColProduto.SummaryItem.FieldName = "Cheque"
-        Me.ColProduto.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Me.ColProduto.SummaryItem.DisplayFormat = "{0:n0}"
+        Me.ColProduto.SummaryItem.FieldName = "Nome Produto"
+        Me.ColProduto.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Count
         Me.ColProduto.Visible = True
         Me.ColProduto.VisibleIndex = 1
         Me.ColProduto.Width = 330

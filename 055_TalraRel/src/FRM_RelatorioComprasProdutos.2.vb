@@ -178,6 +178,7 @@ Partial Public Class FRM_RelatorioComprasProdutos
 
             Grava_Arquivo_Texto("c:\ms\sellerionet\comando.txt", arzComando)
             If Not CarregaGridTotalLocal(ConexaoFuncoesDados, GridControl1, arzComando, UsarCLS.TemWEB) Then
+                Me.PbAguarde.Visible = False
                 Me.Cursor = Cursors.Default
                 Exit Function
             End If
@@ -294,8 +295,8 @@ Partial Public Class FRM_RelatorioComprasProdutos
 
             AddHandler link.CreatePageHeaderArea, New DevExpress.XtraPrinting.CreateAreaEventHandler(AddressOf Link_CreatePageHeaderArea)
             Dim PageFooter As New DevExpress.XtraPrinting.PageFooterArea
-            ' XtraPrinting fills {0} with the current page number and {1} with the page count.
-            PageFooter.Content.Add("Página {0} of {1}")
+            ' XtraPrinting fills [Page #] with the current page number and [Pages #] with the page count.
+            PageFooter.Content.Add("Página [Page #] of [Pages #]")
             PageFooter.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim PageHeaderFooter As DevExpress.XtraPrinting.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PageFooter)
 
@@ -319,7 +320,11 @@ Partial Public Class FRM_RelatorioComprasProdutos
 
     Private Sub FRM_RelatorioComprasProdutos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            Me.txtDataInicio.Focus()
+            Static FocoInicialFeito As Boolean = False
+            If Not FocoInicialFeito Then
+                FocoInicialFeito = True
+                Me.txtDataInicio.Focus()
+            End If
         Catch ex As Exception
         End Try
 
@@ -457,6 +462,8 @@ Partial Public Class FRM_RelatorioComprasProdutos
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
 
     End Sub
