@@ -270,8 +270,12 @@ Partial Public Class FRM_RelatorioComprasProdutosDiarias
 
     Private Sub FRM_RelatorioComprasProdutosDiarias_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            ' This runs on every repaint, so focus keeps returning to the start date.
-            txtDataInicio.Focus()
+            ' This acts on the first paint only, so focus starts on the start date.
+            Static FocoInicialFeito As Boolean = False
+            If Not FocoInicialFeito Then
+                FocoInicialFeito = True
+                txtDataInicio.Focus()
+            End If
         Catch ex As Exception
         End Try
     End Sub
@@ -343,6 +347,8 @@ Partial Public Class FRM_RelatorioComprasProdutosDiarias
             ExportaRelatoriosExcel(GridControl1, "C:\Ms\SelleRioNet\Relatorios\", "RelatoriosCompraProdutos.xls", "Arquivos Excel (*.xls)|*.xls")
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
@@ -355,6 +361,8 @@ Partial Public Class FRM_RelatorioComprasProdutosDiarias
             ExportaRelatoriosTXT(GridView2, "C:\Ms\SelleRioNet\Relatorios\", "RelatoriosCompraProdutos.txt", "Arquivos Texto (*.txt)|*.txt", "", True)
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
@@ -367,6 +375,8 @@ Partial Public Class FRM_RelatorioComprasProdutosDiarias
             ExportaRelatoriosHTML(GridView2, "C:\Ms\SelleRioNet\Relatorios\", "RelatoriosCompraProdutos.html", "Arquivos Texto (*.html)|*.html")
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
