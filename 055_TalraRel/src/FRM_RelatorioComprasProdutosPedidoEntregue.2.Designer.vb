@@ -486,8 +486,8 @@ Partial Class FRM_RelatorioComprasProdutosPedidoEntregue
         Me.ColDataEntrega.AppearanceHeader.Options.UseTextOptions = True
         Me.ColDataEntrega.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
         Me.ColDataEntrega.Caption = "Data"
-        Me.ColDataEntrega.DisplayFormat.FormatString = "{0:n2}"
-        Me.ColDataEntrega.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColDataEntrega.DisplayFormat.FormatString = "{0:d}"
+        Me.ColDataEntrega.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
         Me.ColDataEntrega.FieldName = "Data Entrega"
         Me.ColDataEntrega.Name = "ColDataEntrega"
         Me.ColDataEntrega.OptionsColumn.AllowEdit = False
