@@ -1163,7 +1163,7 @@ Partial Public Class FRM_RelatorioConsumoClientes
         Me.GridView1.GridControl = Me.GridControl2
         Me.GridView1.GroupCount = 2
         Me.GridView1.GroupRowHeight = 0
-        Me.GridView1.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Valor Total", Me.ColPontos, "{0:n2}")})
+        Me.GridView1.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Pontos", Me.ColPontos, "{0:n2}")})
         Me.GridView1.Name = "GridView1"
         Me.GridView1.OptionsMenu.EnableGroupPanelMenu = False
         Me.GridView1.OptionsNavigation.UseTabKey = False

@@ -266,6 +266,8 @@ Partial Public Class FRM_RelatorioConsumoClientes
                 Call MontaMsgBox("Lista sem dados !", 1, UsarCLS.paf_nome) : Exit Sub
             End If
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up Then
+                If e.KeyCode = Keys.Down Then GridView1.MoveNext() : e.Handled = True
+                If e.KeyCode = Keys.Up Then GridView1.MovePrev() : e.Handled = True
                 Call CarregaCupons()
                 Exit Sub
             End If

@@ -61,6 +61,8 @@ Partial Public Class FRM_RelatorioConsumoClientes
             ' Create the report's document and invoke its Preview window.
             tool.CreateDocument()
             tool.ShowPreviewDialog()
+            tool.PrintingSystem.Dispose()
+            tool.Dispose()
 
             _Result = True
 
@@ -148,6 +150,8 @@ Partial Public Class FRM_RelatorioConsumoClientes
             ' Create the report's document and invoke its Preview window.
             tool.CreateDocument()
             tool.ShowPreviewDialog()
+            tool.PrintingSystem.Dispose()
+            tool.Dispose()
 
             _Result = True
 
