@@ -234,6 +234,7 @@ SelecaoLojaC_OK:
         Try
             Imprime40Colunas(False)
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub PbMenuImprime40ColunaCodigo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuImprime40ColunaCodigo.Click
@@ -476,6 +477,8 @@ SelecaoLojaC_OK:
 
             Printer.CreateDocument()
             Printer.ShowPreviewDialog()
+            Printer.PrintingSystem.Dispose()
+            Printer.Dispose()
             Imprime80Colunas = True
 
             Exit Function
@@ -495,6 +498,7 @@ SelecaoLojaC_OK:
                 MsgBox("Lista sem dados !", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub PbMenuExportaHTML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportaHTML.Click

@@ -32,7 +32,7 @@ Partial Public Class FRM_RelatorioCardapio
                 MsgBox("Lista sem dados !", 48, UsarCLS.paf_nome)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -181,7 +181,7 @@ Partial Public Class FRM_RelatorioCardapio
         Try
             CarregaRelatorio(True)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
