@@ -233,7 +233,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
 
     Private Sub btnMenuExcelProdutos_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExcelProdutos.ItemClick
         Try
-            If GridView1.DataRowCount = 0 Then
+            If GridView2.DataRowCount = 0 Then
                 MontaMsgBox("Lista sem dados!", 2, ClassesDraveDex.Configuracoes.Config.paf_nome)
                 Exit Sub
             End If
@@ -257,7 +257,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
 
     Private Sub btnMenuHtmlProdutos_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuHtmlProdutos.ItemClick
         Try
-            If GridView1.DataRowCount = 0 Then
+            If GridView2.DataRowCount = 0 Then
                 MontaMsgBox("Lista sem dados!", 2, ClassesDraveDex.Configuracoes.Config.paf_nome)
                 Exit Sub
             End If
