@@ -90,7 +90,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
         Try
 
 
-            If GridView1.DataRowCount = 0 Then
+            If GridView2.DataRowCount = 0 Then
                 Call FuncoesDados.MontaMsgBox("Lista sem dados!", 2, FuncoesDados.UsarCLS.paf_nome)
                 Exit Sub
             End If
@@ -102,7 +102,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
 
     Private Sub PbMenuHtmlProdutos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PbMenuHtmlProdutos.Click
         Try
-            If GridView1.DataRowCount = 0 Then
+            If GridView2.DataRowCount = 0 Then
                 Call FuncoesDados.MontaMsgBox("Lista sem dados!", 2, FuncoesDados.UsarCLS.paf_nome)
                 Exit Sub
             End If
@@ -132,7 +132,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
     Private Sub PbMenuTxtProdutos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PbMenuTxtProdutos.Click
         Try
 
-            If GridView1.DataRowCount = 0 Then
+            If GridView2.DataRowCount = 0 Then
                 Call FuncoesDados.MontaMsgBox("Lista sem dados!", 2, FuncoesDados.UsarCLS.paf_nome)
                 Exit Sub
             End If
@@ -148,7 +148,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
                 Call FuncoesDados.MontaMsgBox("Lista sem dados!", 2, FuncoesDados.UsarCLS.paf_nome)
                 Exit Sub
             End If
-            Call FuncoesDados.ExportaRelatoriosTXT(GridView1, "C:\Ms\MisterChefNet\Relatorios\", "RelatorioProdutos" & TipoRelatorio & ".txt", "Arquivos Texto (*.txt)|*.txt", "", True)
+            Call FuncoesDados.ExportaRelatoriosTXT(GridView1, "C:\Ms\MisterChefNet\Relatorios\", "Relatorio" & TipoRelatorio & ".txt", "Arquivos Texto (*.txt)|*.txt", "", True)
 
         Catch ex As Exception
         End Try
