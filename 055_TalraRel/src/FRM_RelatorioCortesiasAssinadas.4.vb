@@ -496,8 +496,8 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
                 colXX += 1
                 If chkDetalhado.Checked Then
                     ColMovimento.Visible = True
-                    ColMovimento.VisibleIndex = GrXX
-                    GrXX += 1
+                    ColMovimento.VisibleIndex = colXX
+                    colXX += 1
                 Else
                     ColMovimento.Visible = False
                 End If
@@ -553,8 +553,8 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
                 colXX += 1
                 If chkDetalhado.Checked Then
                     ColMovimento.Visible = True
-                    ColMovimento.VisibleIndex = GrXX
-                    GrXX += 1
+                    ColMovimento.VisibleIndex = colXX
+                    colXX += 1
                 Else
                     ColMovimento.Visible = False
                 End If
