@@ -461,12 +461,12 @@ Partial Public Class FRM_RelatorioEstoqueGeral
     Private Sub chkInventario_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkInventario.CheckedChanged
         ' Stock counting hides every price column and the minimum and purchase quantities.
         If chkInventario.Checked Then
+            ChkPreco.Checked = False
             ColPrecoVenda.Visible = False
             ColPrecoCompra.Visible = False
             ColQtdeMinima.Visible = False
             ColQtdeCompra.Visible = False
             ColValor.Visible = False
-            ChkPreco.Checked = False
         Else
             ColPrecoVenda.Visible = True
             ColQtdeCompra.Visible = True
