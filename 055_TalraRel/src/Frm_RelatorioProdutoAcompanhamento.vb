@@ -369,6 +369,7 @@ Public Class FRM_RelatorioProdutoAcompanhamento
             Controle.DataSource = Nothing
             ' This drops the store grouping from the previous run before it may be added again.
             GridView2.ClearGrouping()
+            GridView2.GroupSummary.Clear()
 
 
             '-- Carrega as linhas
