@@ -216,6 +216,7 @@ Partial Public Class FRM_RelatorioContasaPagarMensal
     Private Sub FRM_RelatorioContasaPagarMensal_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioContasaPagarMensal_Paint
             FuncoesDados.LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try

@@ -407,6 +407,7 @@ Public Class FRM_RelatorioProdutoAcompanhamento
 
     Private Sub FRM_RelatorioProdutoAcompanhamento_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutoAcompanhamento_Paint
             txtDataInicio.Focus()
         Catch Ex As Exception
         End Try

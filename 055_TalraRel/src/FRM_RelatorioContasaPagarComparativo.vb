@@ -372,6 +372,7 @@ Public Class FRM_RelatorioContasaPagarComparativo
     End Function
     Private Sub FRM_RelatorioContasaPagarComparativo_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioContasaPagarComparativo_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
 

@@ -303,6 +303,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
 
     Private Sub FRM_RelatorioCortesiasAssinadas_Paint(sender As Object, e As Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioCortesiasAssinadas_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
 

@@ -147,6 +147,7 @@ Partial Public Class FRM_RelatorioDescontos
     End Function
     Private Sub FRM_RelatorioDescontos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioDescontos_Paint
             FuncoesDados.LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try

@@ -192,6 +192,7 @@ Partial Public Class FRM_RelatorioFaturamento
 
     Private Sub FRM_RelatorioFaturamento_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioFaturamento_Paint
             Me.txtDataInicio.Focus()
 
         Catch ex As Exception

@@ -359,7 +359,8 @@ Partial Public Class FRM_RelatorioProdutosCMV
                                                ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
         Try
-            ' Focus returns to the start date on every repaint.
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCMV_Paint
+            ' Focus goes to the start date on the first paint only.
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

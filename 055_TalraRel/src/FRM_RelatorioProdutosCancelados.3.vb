@@ -326,10 +326,11 @@ Sair:
 #End Region
 
     ''' <summary>
-    ''' Runs on every repaint, so focus returns to the start date each time the form redraws.
+    ''' Runs on the first paint only, so focus goes to the start date when the form first shows.
     ''' </summary>
     Private Sub FRM_RelatorioProdutosCancelados_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCancelados_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

@@ -357,6 +357,7 @@ Partial Public Class FRM_RelatorioProdutosInsumos
 
     Private Sub FRM_RelatorioProdutosInsumos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosInsumos_Paint
             txtDataInicio.Focus()
 
         Catch ex As Exception

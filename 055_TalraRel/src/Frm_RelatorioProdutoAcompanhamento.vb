@@ -214,8 +214,9 @@ Public Class FRM_RelatorioProdutoAcompanhamento
 #Region "FRM_RelatorioProdutoAcompanhamento_Paint"
     Private Sub FRM_RelatorioProdutoAcompanhamento_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
-            ' This runs on every repaint, so the start date takes focus each time the form
-            ' redraws.
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutoAcompanhamento_Paint
+            ' This runs on the first paint only, so the start date takes focus when the form
+            ' first shows.
             Me.txtDataInicio.Focus()
         Catch ex As Exception
 
