@@ -473,6 +473,21 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 23 for an inventory count after "Sem Preço": the price and value columns stay
+    ' hidden
+    <Fact>
+    Public Sub Relatorio23InventarioSemPrecos()
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioEstoqueGeral)("23",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkPreco"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "chkInventario"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                For Each coluna In {"ColPrecoVenda", "ColPrecoCompra", "ColValor"}
+                    Assert.False(CType(Tela.Membro(t, coluna), DevExpress.XtraGrid.Columns.GridColumn).Visible, coluna)
+                Next
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Report 25, Produtos Compostos e Processados: the store's composed products, not a
     ' plain one
     <Fact>

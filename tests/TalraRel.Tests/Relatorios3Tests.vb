@@ -96,6 +96,31 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 26 with two stores ticked: refused with its message, and the stores stay listed
+    ' so that one can be chosen
+    <Fact>
+    Public Sub Relatorio26DuasLojasMarcadas()
+        Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Nome Loja]) VALUES (99326, 'TESTE REL3 LOJA')")
+        Ambiente.Consulta("INSERT INTO [loja_usuario] ([usuario], [Loja]) VALUES (1, 99326)")
+        Licenca_Multilojas = True
+        Licenca_Multilojas_QTDE = 10
+        Try
+            Dim mensagens = AbreRelatorio(Of FRM_RelatorioObservacoes)("26",
+                Sub(t)
+                    Dim lojas = CType(Tela.Membro(t, "GridView5"), GridView)
+                    For i = 0 To lojas.DataRowCount - 1
+                        lojas.SetRowCellValue(i, "Marcar", True)
+                    Next
+                    Filtra(t, CDate(Dia), CDate(Dia))
+                    Assert.Equal(2, lojas.DataRowCount)
+                End Sub)
+            Assert.Equal({"É permitido apenas uma loja por vez."}, mensagens)
+        Finally
+            Ambiente.Consulta("DELETE FROM [loja_usuario] WHERE [Loja] = 99326")
+            Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] = 99326")
+        End Try
+    End Sub
+
     ' Report 47, Estoque Auxiliar de Produtos: a product's main stock, and its total with
     ' what its auxiliary stock rooms hold
     <Fact>

@@ -1059,6 +1059,22 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 3 filtered twice with the totalizer on: each column is summed once in the group rows
+    <Fact>
+    Public Sub Relatorio3TotalizadorFiltradoDuasVezes()
+        Ambiente.Consulta("INSERT INTO [Recebimentos] ([Loja], [Data Caixa], [Nº Caixa], [Tipo Pagamento], [Valor Total]) VALUES (1, '" & Dia & "', 9332, 'DINHEIRO', 100)")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioFaturamento)("3",
+            Sub(t)
+                CType(Tela.Membro(t, "chkTotalizador"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim campos = CType(Tela.Membro(t, "GridView2"), GridView).GroupSummary.Select(Function(s) s.FieldName).ToList()
+                Assert.Contains("DINHEIRO", campos)
+                Assert.Equal(campos.Distinct().Count(), campos.Count)
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Report 37, Comparativo de Contas: the period's payables by account of plan 1, each
     ' account's share of them and the share it is expected to take
     <Fact>
@@ -1130,6 +1146,21 @@ Public Class RelatoriosTests
         Dim tributo = Xml.Linq.XElement.Load(arquivo).Elements("Column").Single(Function(c) CStr(c.Attribute("FieldName")) = "Tributo")
         Assert.Equal("true", CStr(tributo.Attribute("Visible")))
         Assert.Equal("4", CStr(tributo.Attribute("VisibleIndex")))
+    End Sub
+
+    ' Report 27 with courtesies listed but no product loaded: the products' text export warns
+    ' that the list is empty instead of writing an empty file
+    <Fact>
+    Public Sub Relatorio27ExportaProdutosSemProdutos()
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Tipo Pagamento], [Valor Total], [Sangria], [Repique]) VALUES (1, '" & Dia & "', 93, 93227, 'CORTESIA', 25, 0, 0)")
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioCortesiasAssinadas)("27",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Assert.NotEqual(0, CType(Tela.Membro(t, "GridView1"), GridView).DataRowCount)
+                Assert.Equal(0, CType(Tela.Membro(t, "GridView2"), GridView).DataRowCount)
+                Tela.Clica(t, "btnMenuTxtProdutos")
+            End Sub)
+        Assert.Equal({"Lista sem dados!"}, mensagens)
     End Sub
 
     ' Report 27, Listagem de Cortesias: the courtesies of the period with the customer who
