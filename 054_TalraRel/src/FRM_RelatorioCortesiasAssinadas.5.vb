@@ -65,6 +65,8 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
             pcpLink.Margins.Right = 5
             pcpLink.CreateDocument()
             pcpLink.ShowPreviewDialog()
+            pcpLink.PrintingSystem.Dispose()
+            pcpLink.Dispose()
             PrintProdutos = True
 
         Catch ex As Exception

@@ -351,6 +351,8 @@ Public Class FRM_RelatorioDescidaProdutos
             Link.CreateDocument()
             'visualiza o relatorio'
             Link.ShowPreviewDialog()
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
 
             Return True
 

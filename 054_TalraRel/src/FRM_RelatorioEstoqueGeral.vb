@@ -256,6 +256,8 @@ Public Class FRM_RelatorioEstoqueGeral
             wwwLink1.Margins.Right = 5
             wwwLink1.CreateDocument()
             wwwLink1.ShowPreviewDialog()
+            wwwLink1.PrintingSystem.Dispose()
+            wwwLink1.Dispose()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
         End Try

@@ -428,6 +428,8 @@ Partial Public Class FRM_RelatorioFaturamento
             Link.PrintingSystem.ShowMarginsWarning = False
             Link.CreateDocument()
             Link.ShowPreviewDialog()
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
             Resultado = True
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)

@@ -355,6 +355,8 @@ Partial Public Class FRM_RelatorioObservacoes
 
 
             link1.ShowPreviewDialog()
+            link1.PrintingSystem.Dispose()
+            link1.Dispose()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
         End Try
@@ -394,6 +396,8 @@ Partial Public Class FRM_RelatorioObservacoes
             link1.CreateDocument()
 
             link1.ShowPreviewDialog()
+            link1.PrintingSystem.Dispose()
+            link1.Dispose()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
         End Try

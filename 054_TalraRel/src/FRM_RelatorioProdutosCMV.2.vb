@@ -407,6 +407,8 @@ Partial Public Class FRM_RelatorioProdutosCMV
             link.CreateDocument()
 
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
             ImprimeProdutos = True
         Catch ex As Exception

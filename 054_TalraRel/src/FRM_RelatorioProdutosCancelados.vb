@@ -328,6 +328,8 @@ Public Class FRM_RelatorioProdutosCancelados
             link.Landscape = True
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
             PrintRelatorioCancelamento = True
 
