@@ -344,7 +344,7 @@ namespace DevExpress.XtraPrinting
             var footer = (link?.PageHeaderFooter as PageHeaderFooter)?.Footer;
             if (footer != null)
                 using (var f = new StringFormat { Alignment = footer.LineAlignment == BrickAlignment.Far ? StringAlignment.Far : footer.LineAlignment == BrickAlignment.Center ? StringAlignment.Center : StringAlignment.Near })
-                    g.DrawString(string.Join("   ", footer.Content.Select(c => string.Format(c, page, pages))), footer.Font, Brushes.Black, new RectangleF(m.Left, m.Bottom + 4, m.Width, rowH), f);
+                    g.DrawString(string.Join("   ", footer.Content.Select(c => c.Replace("[Page #]", page.ToString()).Replace("[Pages #]", pages.ToString()))), footer.Font, Brushes.Black, new RectangleF(m.Left, m.Bottom + 4, m.Width, rowH), f);
             Draw(g, link?.MarginalFooter, m.Left, m.Bottom + rowH + 4, pages);
         }
 
