@@ -554,8 +554,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             AddHandler link1.CreateInnerPageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim pfa1 As New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} is replaced by the page number and {1} by the total number of pages.
-            pfa1.Content.Add("Página {0} of {1}")
+            ' [Page #] is replaced by the page number and [Pages #] by the total number of pages.
+            pfa1.Content.Add("Página [Page #] of [Pages #]")
             pfa1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim pfh1 As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pfa1)

@@ -681,7 +681,7 @@ Public Class FRM_Calendario_Aniversarios
             AddHandler link1.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
             Dim pfooter As New DevExpress.XtraPrinting.PageFooterArea
-            pfooter.Content.Add("Página {0} of {1}")
+            pfooter.Content.Add("Página [Page #] of [Pages #]")
 
             pfooter.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 

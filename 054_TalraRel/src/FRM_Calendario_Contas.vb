@@ -774,8 +774,8 @@ Public Class FRM_Calendario_Contas
             AddHandler link.CreateInnerPageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             footer0 = New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is the page number and {1} is the page count.
-            footer0.Content.Add("Página {0} of {1}")
+            ' [Page #] is the page number and [Pages #] is the page count.
+            footer0.Content.Add("Página [Page #] of [Pages #]")
             footer0.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             pageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer0)
             ' The hidden PictureBox1 exists only to supply this image to the report.

@@ -532,7 +532,7 @@ Partial Public Class FRM_Calendario_Recebimento
             AddHandler printableComponentLink1.CreateInnerPageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             FooterArea = New PageFooterArea()
-            FooterArea.Content.Add("Página {0} of {1}")
+            FooterArea.Content.Add("Página [Page #] of [Pages #]")
             FooterArea.LineAlignment = BrickAlignment.Near
             ' Coloca paginação
             PHF = New PageHeaderFooter(Nothing, FooterArea)

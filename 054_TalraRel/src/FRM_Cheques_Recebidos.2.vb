@@ -275,8 +275,8 @@ Partial Public Class FRM_Cheques_Recebidos
             ' document.
             AddHandler printableComponentLink1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim footer As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is the current page and {1} is the total page count.
-            footer.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page and [Pages #] is the total page count.
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim phf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
             Figura = PictureBox1.Image

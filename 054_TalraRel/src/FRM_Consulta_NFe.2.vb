@@ -330,8 +330,8 @@ Partial Public Class FRM_Consulta_NFe
             'código para criar cabeçalho e rodapé 
             Dim header_footer As DevExpress.XtraPrinting.PageHeaderFooter
             Dim pf As New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} and {1} are the page number and page count placeholders.
-            pf.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are the page number and page count placeholders.
+            pf.Content.Add("Página [Page #] of [Pages #]")
             pf.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             header_footer = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pf)
 

@@ -49,7 +49,7 @@ Partial Public Class FRM_Consulta_Pedido_Venda
 
             ' Build a footer area with page information -> page x of y
             Dim footerArea As New PageFooterArea()
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = BrickAlignment.Far
             Dim phfArea As New PageHeaderFooter(Nothing, footerArea)
 

@@ -454,7 +454,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
             ' set before CreateDocument builds the pages.
             AddHandler prt.CreateInnerPageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             pfar = New PageFooterArea()
-            pfar.Content.Add("Página {0} of {1}")
+            pfar.Content.Add("Página [Page #] of [Pages #]")
             pfar.LineAlignment = BrickAlignment.Near
             hf = New PageHeaderFooter(Nothing, pfar)
 

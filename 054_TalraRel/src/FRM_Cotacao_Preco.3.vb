@@ -288,9 +288,9 @@ Partial Public Class FRM_Cotacao_Preco
                 AddHandler objLink.CreateInnerPageHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
                 objPageFooterArea = New PageFooterArea()
-                ' {0} and {1} are filled in by the printing system with the page number and page
+                ' [Page #] and [Pages #] are filled in by the printing system with the page number and page
                 ' count.
-                objPageFooterArea.Content.Add("Página {0} of {1}")
+                objPageFooterArea.Content.Add("Página [Page #] of [Pages #]")
                 objPageFooterArea.LineAlignment = BrickAlignment.Near
                 Dim pageHeader As PageHeaderFooter = New PageHeaderFooter(Nothing, objPageFooterArea)
 

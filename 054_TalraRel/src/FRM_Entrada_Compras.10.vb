@@ -257,7 +257,7 @@ Partial Public Class FRM_Entrada_Compras
       TituloRelatorio = "Entrada de Mercadorias"
       AddHandler Link.CreateReportHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
       Dim pageFooterArea As New PageFooterArea()
-      pageFooterArea.Content.Add("Página {0} of {1}")
+      pageFooterArea.Content.Add("Página [Page #] of [Pages #]")
       pageFooterArea.LineAlignment = BrickAlignment.Near
       Dim ph As PageHeaderFooter
       ph = New PageHeaderFooter(Nothing, pageFooterArea)

@@ -285,7 +285,7 @@ Public Class FRM_Listagem_Funcionario
             AddHandler link1.CreateMarginalHeaderArea, New DevExpress.XtraPrinting.CreateAreaEventHandler(AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea)
 
             Dim pageFooterArea2 As New DevExpress.XtraPrinting.PageFooterArea()
-            pageFooterArea2.Content.Add("Página {0} of {1}")
+            pageFooterArea2.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea2.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim horzHeaderFooter2 As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea2)
             FuncoesDados.Figura = PictureBox1.Image

@@ -192,7 +192,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
 
             Dim footerArea As PageFooterArea
             footerArea = New PageFooterArea()
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim phf As PageHeaderFooter

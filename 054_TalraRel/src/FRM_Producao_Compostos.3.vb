@@ -197,8 +197,8 @@ Partial Public Class FRM_Producao_Compostos
 
 
             Dim PageFooter As DevExpress.XtraPrinting.PageFooterArea = New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is replaced by the page number and {1} by the page count.
-            PageFooter.Content.Add("Página {0} of {1}")
+            ' [Page #] is replaced by the page number and [Pages #] by the page count.
+            PageFooter.Content.Add("Página [Page #] of [Pages #]")
             PageFooter.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim PageHeaderFooter As DevExpress.XtraPrinting.PageHeaderFooter =
                 New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PageFooter)

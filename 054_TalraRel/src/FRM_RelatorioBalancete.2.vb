@@ -277,7 +277,7 @@ Partial Public Class FRM_RelatorioBalancete
             AddHandler compositeLink.CreateMarginalHeaderArea, New CreateAreaEventHandler(AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea)
 
             Dim footerArea As PageFooterArea = New PageFooterArea()
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = BrickAlignment.Near
 
             ' The header slot is left empty here. The page header comes from the

@@ -445,8 +445,8 @@ Partial Public Class FRM_RelatorioCardapio
 
             pfaArmazena = New DevExpress.XtraPrinting.PageFooterArea()
             With pfaArmazena
-                ' {0} and {1} are filled in with the current page number and the total page count.
-                .Content.Add("Página {0} of {1}")
+                ' [Page #] and [Pages #] are filled in with the current page number and the total page count.
+                .Content.Add("Página [Page #] of [Pages #]")
                 .LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             End With
 

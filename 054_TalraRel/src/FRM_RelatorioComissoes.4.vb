@@ -62,7 +62,7 @@ Partial Public Class FRM_RelatorioComissoes
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''
             'RODAPE PADRÃO
             pafBaseNav = New DevExpress.XtraPrinting.PageFooterArea()
-            pafBaseNav.Content.Add("Página {0} of {1}")
+            pafBaseNav.Content.Add("Página [Page #] of [Pages #]")
             pafBaseNav.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             phfBase = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pafBaseNav)
             Figura = PictureBox1.Image

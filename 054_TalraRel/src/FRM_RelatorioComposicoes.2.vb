@@ -335,7 +335,7 @@ Partial Public Class FRM_RelatorioComposicoes
             ' set on FuncoesDados before that call.
             AddHandler PCL.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
             pfa = New PageFooterArea
-            pfa.Content.Add(CType("Página {0} of {1}", String))
+            pfa.Content.Add(CType("Página [Page #] of [Pages #]", String))
             pfa.LineAlignment = BrickAlignment.Near
             phf = New PageHeaderFooter(Nothing, pfa)
             FuncoesDados.Figura = PictureBox1.Image
@@ -374,7 +374,7 @@ Partial Public Class FRM_RelatorioComposicoes
             ' set on FuncoesDados before that call.
             AddHandler PCL.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
             pfa = New PageFooterArea
-            pfa.Content.Add(CType("Página {0} of {1}", String))
+            pfa.Content.Add(CType("Página [Page #] of [Pages #]", String))
             pfa.LineAlignment = BrickAlignment.Near
             phf = New PageHeaderFooter(Nothing, pfa)
             FuncoesDados.Figura = PictureBox1.Image

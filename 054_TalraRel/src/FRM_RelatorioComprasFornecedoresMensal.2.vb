@@ -263,8 +263,8 @@ Partial Public Class FRM_RelatorioComprasFornecedoresMensal
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim pageFooterAreaTop As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is the current page number and {1} is the page count.
-            pageFooterAreaTop.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page number and [Pages #] is the page count.
+            pageFooterAreaTop.Content.Add("Página [Page #] of [Pages #]")
             pageFooterAreaTop.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim headerFooterTop As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterAreaTop)
             Figura = PictureBox1.Image

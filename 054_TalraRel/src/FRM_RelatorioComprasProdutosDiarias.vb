@@ -273,7 +273,7 @@ Public Class FRM_RelatorioComprasProdutosDiarias
 
             Dim pageFooterArea1 As DevExpress.XtraPrinting.PageFooterArea = New DevExpress.XtraPrinting.PageFooterArea()
 
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = BrickAlignment.Near
 
             Dim pageHeaderFooter As New PageHeaderFooter(Nothing, pageFooterArea1)

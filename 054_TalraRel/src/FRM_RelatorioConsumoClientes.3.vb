@@ -148,7 +148,7 @@ Partial Public Class FRM_RelatorioConsumoClientes
             AddHandler printTool.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             ' Show the Preview or Exports to spreadsheet 
             Dim pageFooterArea2 As DevExpress.XtraPrinting.PageFooterArea = New DevExpress.XtraPrinting.PageFooterArea()
-            pageFooterArea2.Content.Add("Página {0} of {1}")
+            pageFooterArea2.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea2.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim headerFooter As DevExpress.XtraPrinting.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea2)
             Figura = PictureBox1.Image
@@ -213,7 +213,7 @@ Partial Public Class FRM_RelatorioConsumoClientes
             AddHandler printTool.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             ' Show the Preview or Exports to spreadsheet 
             Dim pageFooterArea2 As DevExpress.XtraPrinting.PageFooterArea = New DevExpress.XtraPrinting.PageFooterArea()
-            pageFooterArea2.Content.Add("Página {0} of {1}")
+            pageFooterArea2.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea2.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim headerFooter As DevExpress.XtraPrinting.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea2)
             Figura = PictureBox1.Image

@@ -382,7 +382,7 @@ SaiFunction:
             End If
             AddHandler link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             area = New PageFooterArea()
-            area.Content.Add("Página {0} of {1}")
+            area.Content.Add("Página [Page #] of [Pages #]")
             area.LineAlignment = BrickAlignment.Near
             header = New PageHeaderFooter(Nothing, area)
             Figura = PictureBox1.Image

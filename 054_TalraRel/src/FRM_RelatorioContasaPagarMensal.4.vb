@@ -177,7 +177,7 @@ Partial Public Class FRM_RelatorioContasaPagarMensal
             AddHandler pcl.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
             Dim footerPage As DevExpress.XtraPrinting.PageFooterArea = New DevExpress.XtraPrinting.PageFooterArea()
-            footerPage.Content.Add("Página {0} of {1}")
+            footerPage.Content.Add("Página [Page #] of [Pages #]")
             footerPage.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim header As DevExpress.XtraPrinting.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerPage)
             FuncoesDados.Figura = PictureBox1.Image

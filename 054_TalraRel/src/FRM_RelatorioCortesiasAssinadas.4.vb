@@ -667,7 +667,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
             AddHandler link1.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
             Dim footer As New DevExpress.XtraPrinting.PageFooterArea()
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim pageFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
 

@@ -49,7 +49,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
             AddHandler pcpLink.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             PageFooter = New PageFooterArea
-            PageFooter.Content.Add("Página {0} of {1}")
+            PageFooter.Content.Add("Página [Page #] of [Pages #]")
             PageFooter.LineAlignment = BrickAlignment.Near
 
             PageHeaderFooter = New PageHeaderFooter(Nothing, PageFooter)

@@ -118,7 +118,7 @@ Partial Public Class FRM_RelatorioDebitoAutomatico
 
             Dim footerArea As New DevExpress.XtraPrinting.PageFooterArea()
 
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim footer As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerArea)

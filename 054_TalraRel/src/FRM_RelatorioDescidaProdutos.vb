@@ -332,7 +332,7 @@ Public Class FRM_RelatorioDescidaProdutos
 
             'configura o footer'
             Dim PageFooterArea1 As New DevExpress.XtraPrinting.PageFooterArea()
-            PageFooterArea1.Content.Add("Página {0} of {1}")
+            PageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             PageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim P_H_F As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PageFooterArea1)
 

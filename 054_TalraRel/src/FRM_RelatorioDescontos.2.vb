@@ -544,7 +544,7 @@ Partial Public Class FRM_RelatorioDescontos
             AddHandler _Link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim _PageFooterAreaR As PageFooterArea = New PageFooterArea()
-            _PageFooterAreaR.Content.Add("Página {0} of {1}")
+            _PageFooterAreaR.Content.Add("Página [Page #] of [Pages #]")
             _PageFooterAreaR.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim _PageHFR As PageHeaderFooter = New PageHeaderFooter(Nothing, _PageFooterAreaR)
 

@@ -414,8 +414,8 @@ Partial Public Class FRM_RelatorioFaturamento
             End If
             AddHandler Link.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
             PageFooter = New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} and {1} are filled with the current page and the page count.
-            PageFooter.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the current page and the page count.
+            PageFooter.Content.Add("Página [Page #] of [Pages #]")
             PageFooter.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             PageHeader = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PageFooter)
             Figura = Me.PictureBox1.Image

@@ -340,7 +340,7 @@ Partial Public Class FRM_RelatorioObservacoes
 
             Dim footerAreaLink1 As PageFooterArea = New PageFooterArea
 
-            footerAreaLink1.Content.Add("Página {0} of {1}")
+            footerAreaLink1.Content.Add("Página [Page #] of [Pages #]")
             footerAreaLink1.LineAlignment = BrickAlignment.Near
             Dim footerHeaderFooter As PageHeaderFooter = New PageHeaderFooter(Nothing, footerAreaLink1)
             Figura = PictureBox1.Image
@@ -382,7 +382,7 @@ Partial Public Class FRM_RelatorioObservacoes
 
             Dim footerAreaLink1 As PageFooterArea = New PageFooterArea
 
-            footerAreaLink1.Content.Add("Página {0} of {1}")
+            footerAreaLink1.Content.Add("Página [Page #] of [Pages #]")
             footerAreaLink1.LineAlignment = BrickAlignment.Near
             Dim footerHeaderFooter As PageHeaderFooter = New PageHeaderFooter(Nothing, footerAreaLink1)
             Figura = PictureBox1.Image

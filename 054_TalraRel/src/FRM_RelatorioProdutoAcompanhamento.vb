@@ -372,8 +372,8 @@ Public Class FRM_RelatorioProdutoAcompanhamento
 
             AddHandler pcl.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim footerArea As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} and {1} are filled with the current page number and the page count.
-            footerArea.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the current page number and the page count.
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim footer As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerArea)
 

@@ -312,7 +312,7 @@ Public Class FRM_RelatorioProdutosCancelados
 
             ''Vamos colocar o rodapé com o numero de paginas
             pageFooterArea1 = New DevExpress.XtraPrinting.PageFooterArea()
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             pageHF = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)

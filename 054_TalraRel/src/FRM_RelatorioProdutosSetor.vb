@@ -300,7 +300,7 @@ Public Class FRM_RelatorioProdutosSetor
             FuncoesDados.arzDataDoisRelatorio = CStr(txtDataFim.Text)
             AddHandler prt.CreateMarginalHeaderArea, New CreateAreaEventHandler(AddressOf Link_CreateInnerPageHeaderArea)
             foot = New PageFooterArea
-            foot.Content.Add("Página {0} of {1}")
+            foot.Content.Add("Página [Page #] of [Pages #]")
             foot.LineAlignment = BrickAlignment.Near
             rpr = New PageHeaderFooter(Nothing, foot)
             ' PictureBox1 is never shown on the form. It only supplies the image passed to

@@ -357,7 +357,7 @@ Partial Public Class FRM_RelatorioProdutosVendidos
             AddHandler PCL.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
             PFA = New PageFooterArea()
-            PFA.Content.Add("Página {0} of {1}")
+            PFA.Content.Add("Página [Page #] of [Pages #]")
             PFA.LineAlignment = BrickAlignment.Near
             PHF = New PageHeaderFooter(Nothing, PFA)
 

@@ -393,8 +393,8 @@ Public Class FRM_RelatorioProdutosVendidosPorSetor
 
             'Configura rodapé
             Footer = New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is the current page and {1} is the page count.
-            Footer.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page and [Pages #] is the page count.
+            Footer.Content.Add("Página [Page #] of [Pages #]")
             Footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             phf = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, Footer)
 

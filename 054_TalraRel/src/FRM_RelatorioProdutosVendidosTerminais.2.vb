@@ -430,8 +430,8 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
             AddHandler link.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
             pageFooterArea = New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} and {1} are filled by XtraPrinting with the current page and the page count.
-            pageFooterArea.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled by XtraPrinting with the current page and the page count.
+            pageFooterArea.Content.Add("Página [Page #] of [Pages #]")
 
 
             pageFooterArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near

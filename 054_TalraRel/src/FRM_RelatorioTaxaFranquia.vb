@@ -281,7 +281,7 @@ Public Class FRM_RelatorioTaxaFranquia
             AddHandler link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim pfArea As New PageFooterArea()
-            pfArea.Content.Add("Página {0} of {1}")
+            pfArea.Content.Add("Página [Page #] of [Pages #]")
             pfArea.LineAlignment = BrickAlignment.Near
 
             Dim footer As New PageHeaderFooter(Nothing, pfArea)

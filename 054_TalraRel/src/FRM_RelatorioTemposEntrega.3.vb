@@ -42,9 +42,9 @@ Partial Public Class FRM_RelatorioTemposEntrega
             AddHandler link.CreateMarginalHeaderArea, New CreateAreaEventHandler(AddressOf Link_CreateInnerPageHeaderArea)
             Dim footerArea As PageFooterArea
             footerArea = New PageFooterArea()
-            ' XtraPrinting fills {0} with the current page number and {1} with the total page
+            ' XtraPrinting fills [Page #] with the current page number and [Pages #] with the total page
             ' count.
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = BrickAlignment.Near
             Dim pageHF As New PageHeaderFooter(Nothing, footerArea)
             Figura = PictureBox1.Image
@@ -94,7 +94,7 @@ Partial Public Class FRM_RelatorioTemposEntrega
             AddHandler link.CreateMarginalHeaderArea, New CreateAreaEventHandler(AddressOf Link_CreateInnerPageHeaderArea)
             Dim footerArea As PageFooterArea
             footerArea = New PageFooterArea()
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = BrickAlignment.Near
             Dim pageHF As New PageHeaderFooter(Nothing, footerArea)
             Figura = PictureBox1.Image

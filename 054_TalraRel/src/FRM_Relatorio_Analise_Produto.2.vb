@@ -264,7 +264,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
             AddHandler link110.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim pageFooterArea1 As New PageFooterArea()
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = BrickAlignment.Near
             Dim PAGEHEADERFOOTER As New PageHeaderFooter(Nothing, pageFooterArea1)
 

@@ -170,8 +170,8 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
             AddHandler pcl.CreateMarginalHeaderArea, New DevExpress.XtraPrinting.CreateAreaEventHandler(AddressOf Link_CreateInnerPageHeaderArea)
 
             Dim footer As DevExpress.XtraPrinting.PageFooterArea = New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} and {1} are replaced by the current page number and the page count.
-            footer.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are replaced by the current page number and the page count.
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Far
             ' Only a footer is supplied here; the page header comes from the marginal header
             ' event.

@@ -225,8 +225,8 @@ Partial Public Class FRM_Relatorio_Combos_Vendidos
             End If
             AddHandler Reporte.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim pageFooterArea1 As New PageFooterArea()
-            ' {0} is filled with the page number and {1} with the page count.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            ' [Page #] is filled with the page number and [Pages #] with the page count.
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = BrickAlignment.Near
             Dim pageFooterArea2 As PageHeaderFooter = New PageHeaderFooter(Nothing, pageFooterArea1)
             Figura = PictureBox1.Image

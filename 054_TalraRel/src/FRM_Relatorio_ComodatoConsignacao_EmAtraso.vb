@@ -276,7 +276,7 @@ Public Class FRM_Relatorio_ComodatoConsignacao_EmAtraso
 
             AddHandler PrintableComponentLink1.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
             Dim pageFooterArea2 As New DevExpress.XtraPrinting.PageFooterArea
-            pageFooterArea2.Content.Add("Página {0} of {1}")
+            pageFooterArea2.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea2.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim phf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea2)

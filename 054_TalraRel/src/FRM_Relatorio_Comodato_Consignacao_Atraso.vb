@@ -310,8 +310,8 @@ Public Class FRM_Relatorio_Comodato_Consignacao_Atraso
             AddHandler LINK1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim paginaFooterArea As New PageFooterArea()
-            ' The printing system fills {0} with the page number and {1} with the page count.
-            paginaFooterArea.Content.Add("Página {0} of {1}")
+            ' The printing system fills [Page #] with the page number and [Pages #] with the page count.
+            paginaFooterArea.Content.Add("Página [Page #] of [Pages #]")
             paginaFooterArea.LineAlignment = BrickAlignment.Near
 
             Dim PHF As New PageHeaderFooter(Nothing, paginaFooterArea)

@@ -75,7 +75,7 @@ Partial Public Class FRM_Relatorio_Consumo_Clientes_Detalhado
             Dim footer As New PageFooterArea
 
 
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = BrickAlignment.Near
             Dim phf As PageHeaderFooter
 
@@ -157,7 +157,7 @@ Partial Public Class FRM_Relatorio_Consumo_Clientes_Detalhado
             Dim footer As New PageFooterArea
 
 
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = BrickAlignment.Near
             Dim phf As PageHeaderFooter
 

@@ -272,7 +272,7 @@ Public Class FRM_Relatorio_Consumo_Clientes_Produto
 
 
             areaRodape = New PageFooterArea()
-            areaRodape.Content.Add("Página {0} of {1}")
+            areaRodape.Content.Add("Página [Page #] of [Pages #]")
             areaRodape.LineAlignment = BrickAlignment.Near
             Rodape = New PageHeaderFooter(Nothing, areaRodape)
 

@@ -251,7 +251,7 @@ Public Class FRM_Relatorio_Contas_Canceladas
             AddHandler link.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
             Dim pageFooterArea1 As New DevExpress.XtraPrinting.PageFooterArea()
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim phf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)
             Figura = PictureBox1.Image

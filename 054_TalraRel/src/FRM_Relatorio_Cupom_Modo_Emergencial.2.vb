@@ -319,8 +319,8 @@ Partial Public Class FRM_Relatorio_Cupom_Modo_Emergencial
             AddHandler printableComponentLink1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             pageFooterArea1 = New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is the current page and {1} the page count.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page and [Pages #] the page count.
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             pageHeaderFooter1A = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)
 

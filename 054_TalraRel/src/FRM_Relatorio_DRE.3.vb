@@ -81,7 +81,7 @@ Partial Public Class FRM_Relatorio_DRE
          AddHandler Link.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
          Dim pageFooterArea As PageFooterArea = New PageFooterArea
-         pageFooterArea.Content.Add("Página {0} of {1}")
+         pageFooterArea.Content.Add("Página [Page #] of [Pages #]")
          pageFooterArea.LineAlignment = BrickAlignment.Near
 
          Dim hf As PageHeaderFooter = New PageHeaderFooter(Nothing, pageFooterArea)

@@ -321,7 +321,7 @@ Partial Public Class FRM_Relatorio_Diferencas_Caixa
             AddHandler printableComponentLink1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             PageFooterArea1 = New PageFooterArea
-            PageFooterArea1.Content.Add("Página {0} of {1}")
+            PageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             PageFooterArea1.LineAlignment = BrickAlignment.Near
             ' The page header/footer has only a footer area. Nothing is passed for the header.
             pageHeaderFooter1 = New PageHeaderFooter(Nothing, PageFooterArea1)

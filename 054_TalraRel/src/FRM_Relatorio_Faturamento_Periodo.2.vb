@@ -242,8 +242,8 @@ Partial Public Class FRM_Relatorio_Faturamento_Periodo
 
             AddHandler printableComponentLink1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim footerArea As New PageFooterArea
-            ' {0} and {1} are filled with the page number and the page count.
-            footerArea.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the page number and the page count.
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = BrickAlignment.Near
             Dim pageFooter = New PageHeaderFooter(Nothing, footerArea)
 

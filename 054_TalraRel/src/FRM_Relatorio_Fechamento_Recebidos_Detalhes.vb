@@ -314,7 +314,7 @@ Public Class FRM_Relatorio_Fechamento_Recebidos_Detalhes
             AddHandler WhiteLink.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim pageFooter As New DevExpress.XtraPrinting.PageFooterArea
-            pageFooter.Content.Add("Página {0} of {1}")
+            pageFooter.Content.Add("Página [Page #] of [Pages #]")
             pageFooter.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim pageHeaderFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooter)
             Figura = PictureBox1.Image

@@ -191,8 +191,8 @@ Public Class FRM_Relatorio_FidelidadeWeb
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim footer As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is the current page number and {1} is the page count.
-            footer.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page number and [Pages #] is the page count.
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Far
             Dim pageHeaderFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
             ' This image comes from the logo file when FrmLoad found one. Otherwise it is the

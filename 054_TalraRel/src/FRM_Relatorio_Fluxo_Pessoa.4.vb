@@ -291,8 +291,8 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
             AddHandler prtLink.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim footerArea As New PageFooterArea()
-            ' {0} and {1} are filled with the current page number and the page count.
-            footerArea.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the current page number and the page count.
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = BrickAlignment.Near
             Dim phf As New PageHeaderFooter(Nothing, footerArea)
 

@@ -155,8 +155,8 @@ Partial Public Class FRM_Relatorio_Folha_de_Inventario
             AddHandler pcl.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
             Dim pageFooter As PageFooterArea = New PageFooterArea()
-            ' {0} is the current page and {1} is the total page count.
-            pageFooter.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page and [Pages #] is the total page count.
+            pageFooter.Content.Add("Página [Page #] of [Pages #]")
             pageFooter.LineAlignment = BrickAlignment.Near
             Dim pageHeaderFooter As PageHeaderFooter = New PageHeaderFooter(Nothing, pageFooter)
             FuncoesDados.Figura = PictureBox1.Image

@@ -331,8 +331,8 @@ Partial Public Class FRM_Relatorio_Giro_Mesas
 
             Dim footer = New PageFooterArea()
 
-            ' XtraPrinting fills {0} with the page number and {1} with the page count.
-            footer.Content.Add("Página {0} of {1}")
+            ' XtraPrinting fills [Page #] with the page number and [Pages #] with the page count.
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = BrickAlignment.Near
 
             ' No page header is given here, so the only header is what the

@@ -312,8 +312,8 @@ Partial Public Class FRM_Relatorio_Inventario
             End If
             AddHandler link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Area = New PageFooterArea()
-            ' {0} is the current page and {1} the total page count.
-            Area.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page and [Pages #] the total page count.
+            Area.Content.Add("Página [Page #] of [Pages #]")
             Area.LineAlignment = BrickAlignment.Near
             Head = New PageHeaderFooter(Nothing, Area)
 

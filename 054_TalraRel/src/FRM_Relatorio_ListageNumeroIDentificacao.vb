@@ -310,7 +310,7 @@ Public Class FRM_Relatorio_ListageNumeroIDentificacao
             ' as well.
             AddHandler link1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim pfFooter As New PageFooterArea
-            pfFooter.Content.Add("Página {0} of {1}")
+            pfFooter.Content.Add("Página [Page #] of [Pages #]")
             pfFooter.LineAlignment = BrickAlignment.Near
             Dim phfData As New PageHeaderFooter(Nothing, pfFooter)
             ' PictureBox1 is hidden on the form and is only used as the image source for the

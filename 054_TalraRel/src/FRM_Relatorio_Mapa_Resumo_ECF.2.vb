@@ -332,9 +332,9 @@ Partial Public Class FRM_Relatorio_Mapa_Resumo_ECF
             AddHandler printableLink.CreateMarginalHeaderArea, New DevExpress.XtraPrinting.CreateAreaEventHandler(AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea) 'Link_CreateInnerPageHeaderArea
 
             Dim footerArea As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} and {1} are filled by the printing system with the page number and the page
+            ' [Page #] and [Pages #] are filled by the printing system with the page number and the page
             ' count.
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim pageHeaderFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerArea)

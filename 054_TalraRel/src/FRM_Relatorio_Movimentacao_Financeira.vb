@@ -745,8 +745,8 @@ Public Class FRM_Relatorio_Movimentacao_Financeira
             AddHandler printableComponentLink1.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
             Dim pageFooterArea1 As DevExpress.XtraPrinting.PageFooterArea = New DevExpress.XtraPrinting.PageFooterArea()
-            ' In this footer, {0} is the page number and {1} the page count.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            ' In this footer, [Page #] is the page number and [Pages #] the page count.
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim Pagina As DevExpress.XtraPrinting.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)
 

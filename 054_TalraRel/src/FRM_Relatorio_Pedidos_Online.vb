@@ -371,7 +371,7 @@ Public Class FRM_Relatorio_Pedidos_Online
             AddHandler rptLink1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             pageFooterArea1 = New DevExpress.XtraPrinting.PageFooterArea()
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             pageHeaderFooter1 = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)
 

@@ -153,8 +153,8 @@ Public Class FRM_Relatorio_Pontos_Cliente
             AddHandler pc.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
             ' Inserts page info into the page footer.
             Dim pageFooterArea1 As New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} is the current page and {1} is the page total.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page and [Pages #] is the page total.
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim myHeaderFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)

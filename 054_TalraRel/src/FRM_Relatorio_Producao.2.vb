@@ -455,8 +455,8 @@ Partial Public Class FRM_Relatorio_Producao
             AddHandler PCL.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
             Dim footerArea1 As New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} and {1} are the page number and the page count.
-            footerArea1.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are the page number and the page count.
+            footerArea1.Content.Add("Página [Page #] of [Pages #]")
             footerArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim pageHeaderFooter1 As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerArea1)

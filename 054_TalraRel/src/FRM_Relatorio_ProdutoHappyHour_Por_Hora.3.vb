@@ -51,9 +51,9 @@ Partial Public Class FRM_Relatorio_ProdutoHappyHour_Por_Hora
 
             Dim footer As New PageFooterArea()
 
-            ' {0} and {1} are filled by the printing system with the current page number and the
+            ' [Page #] and [Pages #] are filled by the printing system with the current page number and the
             ' page count.
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = BrickAlignment.Far
             ' A null header means only the footer area is printed through this object.
             Dim phfRight As PageHeaderFooter = New PageHeaderFooter(Nothing, footer)

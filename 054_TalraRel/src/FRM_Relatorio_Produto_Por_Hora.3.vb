@@ -38,7 +38,7 @@ Partial Public Class FRM_Relatorio_Produto_Por_Hora
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler link.CreateMarginalHeaderArea, New DevExpress.XtraPrinting.CreateAreaEventHandler(AddressOf Link_CreateInnerPageHeaderArea)
             Dim pFooterArea As New DevExpress.XtraPrinting.PageFooterArea()
-            pFooterArea.Content.Add("Página {0} of {1}")
+            pFooterArea.Content.Add("Página [Page #] of [Pages #]")
             pFooterArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             ' Nothing is passed for the page header, so the page carries only a footer.
             Dim footer As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pFooterArea)

@@ -497,8 +497,8 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler printLink1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim footerArea As New PageFooterArea()
-            ' XtraPrinting fills {0} with the page number and {1} with the page count.
-            footerArea.Content.Add("Página {0} of {1}")
+            ' XtraPrinting fills [Page #] with the page number and [Pages #] with the page count.
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             ' Nothing for the header leaves only the page footer. The top area comes from the
             ' marginal header handler.

@@ -253,7 +253,7 @@ Public Class FRM_Relatorio_Produto_Vendido_Empresa
             AddHandler Link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             myfooter = New DevExpress.XtraPrinting.PageFooterArea()
-            myfooter.Content.Add("Página {0} of {1}")
+            myfooter.Content.Add("Página [Page #] of [Pages #]")
             myfooter.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, myfooter)
 

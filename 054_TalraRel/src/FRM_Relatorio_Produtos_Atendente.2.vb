@@ -336,8 +336,8 @@ Partial Public Class FRM_Relatorio_Produtos_Atendente
 
             'Definir Rodapé
             Dim MarginalFooterArea1 As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} and {1} are filled by the printing system with the page number and page count.
-            MarginalFooterArea1.Content.Add(("Página {0} of {1}"))
+            ' [Page #] and [Pages #] are filled by the printing system with the page number and page count.
+            MarginalFooterArea1.Content.Add(("Página [Page #] of [Pages #]"))
             MarginalFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim headerFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, MarginalFooterArea1)
             '-----------------------------------------------------------------

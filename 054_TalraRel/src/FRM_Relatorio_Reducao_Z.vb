@@ -276,7 +276,7 @@ Public Class FRM_Relatorio_Reducao_Z
 
             Dim pageFooterArea1 As New DevExpress.XtraPrinting.PageFooterArea()
             ' The placeholders are the current page number and the total page count.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim pageHeaderFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)
 

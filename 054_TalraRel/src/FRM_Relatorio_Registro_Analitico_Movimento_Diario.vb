@@ -328,7 +328,7 @@ Public Class FRM_Relatorio_Registro_Analitico_Movimento_Diario
 
             Dim pf As PageFooterArea = New PageFooterArea()
             ' Specify the footer text. 
-            pf.Content.Add("Página {0} of {1}")
+            pf.Content.Add("Página [Page #] of [Pages #]")
             pf.LineAlignment = BrickAlignment.Near
             Dim ph As PageHeaderFooter = New PageHeaderFooter(Nothing, pf)
 

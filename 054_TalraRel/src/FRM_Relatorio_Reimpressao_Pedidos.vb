@@ -253,7 +253,7 @@ Public Class FRM_Relatorio_Reimpressao_Pedidos
             AddHandler Link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim TopArea As New PageFooterArea
-            TopArea.Content.Add("Página {0} of {1}")
+            TopArea.Content.Add("Página [Page #] of [Pages #]")
             TopArea.LineAlignment = BrickAlignment.Near
             Dim newHeaderFooter As New PageHeaderFooter(Nothing, TopArea)
             ' PictureBox1 is hidden by the designer; here it only supplies the image for Figura.

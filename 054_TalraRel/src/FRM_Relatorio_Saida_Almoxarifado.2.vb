@@ -329,7 +329,7 @@ Partial Public Class FRM_Relatorio_Saida_Almoxarifado
             AddHandler rptLink.CreateInnerPageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             ' Create and customize a footer area.
             BricksPageFooter = New PageFooterArea()
-            BricksPageFooter.Content.Add("Página {0} of {1}")
+            BricksPageFooter.Content.Add("Página [Page #] of [Pages #]")
             BricksPageFooter.LineAlignment = BrickAlignment.Near
 
             ' Create a header-footer object, and supply only the footer object to it. This will create an empty header.

@@ -322,7 +322,7 @@ Public Class FRM_Relatorio_Sangrias
             AddHandler Link.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
             Dim ftrPages As New DevExpress.XtraPrinting.PageFooterArea()
-            ftrPages.Content.Add("Página {0} of {1}")
+            ftrPages.Content.Add("Página [Page #] of [Pages #]")
             ftrPages.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim myPageFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, ftrPages)
             ' The picture box is never shown on the form. Its image only feeds the print header.

@@ -448,8 +448,8 @@ Partial Public Class FRM_Relatorio_Transferencia_Entre_Estoque
             AddHandler link.CreateMarginalHeaderArea, New DevExpress.XtraPrinting.CreateAreaEventHandler(AddressOf Link_CreateInnerPageHeaderArea)
 
             objAreaPageFooter = New DevExpress.XtraPrinting.PageFooterArea
-            ' The printing system fills {0} and {1} with the current page and the page count.
-            objAreaPageFooter.Content.Add("Página {0} of {1}")
+            ' The printing system fills [Page #] and [Pages #] with the current page and the page count.
+            objAreaPageFooter.Content.Add("Página [Page #] of [Pages #]")
             objAreaPageFooter.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             pageHeaderFooter1 = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, objAreaPageFooter)
 

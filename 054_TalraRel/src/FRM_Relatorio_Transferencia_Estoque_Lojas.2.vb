@@ -379,9 +379,9 @@ Partial Public Class FRM_Relatorio_Transferencia_Estoque_Lojas
 
             'formatando o rodape da pagina
             Dim pageFooterArea1 As PageFooterArea = New PageFooterArea()
-            ' {0} and {1} are filled by the printing system with the page number and the page
+            ' [Page #] and [Pages #] are filled by the printing system with the page number and the page
             ' count.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = BrickAlignment.Near
 
             'formatando a pagina

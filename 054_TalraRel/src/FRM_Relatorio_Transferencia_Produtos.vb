@@ -272,8 +272,8 @@ Public Class FRM_Relatorio_Transferencia_Produtos
             ' header event fires while the document is built.
             AddHandler printableComponentLink1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim pageFooterArea2 As PageFooterArea = New PageFooterArea()
-            ' {0} is the current page and {1} the total page count.
-            pageFooterArea2.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page and [Pages #] the total page count.
+            pageFooterArea2.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea2.LineAlignment = BrickAlignment.Near
             Dim phf1 As New PageHeaderFooter(Nothing, pageFooterArea2)
             Figura = PictureBox1.Image

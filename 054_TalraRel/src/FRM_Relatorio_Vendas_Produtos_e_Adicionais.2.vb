@@ -421,8 +421,8 @@ Partial Public Class FRM_Relatorio_Vendas_Produtos_e_Adicionais
 
             AddHandler _link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim footerArea As PageFooterArea = New PageFooterArea()
-            ' {0} is replaced with the current page number and {1} with the page count.
-            footerArea.Content.Add("Página {0} of {1}")
+            ' [Page #] is replaced with the current page number and [Pages #] with the page count.
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
 
             footerArea.LineAlignment = BrickAlignment.Near
             Dim header As PageHeaderFooter = New PageHeaderFooter(Nothing, footerArea)

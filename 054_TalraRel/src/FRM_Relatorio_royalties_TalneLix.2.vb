@@ -344,7 +344,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
             TituloRelatorio = "Venda de Produtos"
             AddHandler suImprime.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim PageFooterArea As New DevExpress.XtraPrinting.PageFooterArea
-            PageFooterArea.Content.Add("Página {0} of {1}")
+            PageFooterArea.Content.Add("Página [Page #] of [Pages #]")
             PageFooterArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim PageHeaderFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PageFooterArea)
             Figura = PictureBox1.Image

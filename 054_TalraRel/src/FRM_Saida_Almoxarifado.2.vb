@@ -285,7 +285,7 @@ Partial Public Class FRM_Saida_Almoxarifado
 
             AddHandler pcl.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             pfa = New DevExpress.XtraPrinting.PageFooterArea()
-            pfa.Content.Add("Página {0} of {1}")
+            pfa.Content.Add("Página [Page #] of [Pages #]")
             pfa.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Far
             phf = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pfa)
 

@@ -151,7 +151,7 @@ Partial Public Class FRM_Transferencia_Estoques
             TituloRelatorio = "Transferência entre Estoques: " & cboEstoque.Text & " para " & cboEstoqueDestino.Text
             AddHandler printableComponentLink1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim pageFooterArea1 As New DevExpress.XtraPrinting.PageFooterArea()
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim phf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)
 

@@ -201,7 +201,7 @@ Partial Public Class FRM_Transferencia_Estoques_Lojas
             AddHandler pc.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea 'INFO OPERADOR
 
             Dim PageFooterArea1 As New PageFooterArea()
-            PageFooterArea1.Content.Add("Página {0} of {1}")
+            PageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             PageFooterArea1.LineAlignment = BrickAlignment.Far
             Dim PageHeaderFooter1 As New PageHeaderFooter(Nothing, PageFooterArea1)
 

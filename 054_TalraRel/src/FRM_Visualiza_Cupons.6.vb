@@ -446,8 +446,8 @@ R:
 
             AddHandler link.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
             Dim footer As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} and {1} are filled with the page number and the page count.
-            footer.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the page number and the page count.
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim phf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
 

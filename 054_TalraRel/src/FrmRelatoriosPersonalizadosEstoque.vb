@@ -221,7 +221,7 @@ Public Class FrmRelatoriosPersonalizadosEstoque
             AddHandler printableComponentLink1.CreateInnerPageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim pfa2 As New DevExpress.XtraPrinting.PageFooterArea()
-            pfa2.Content.Add("Página {0} of {1}")
+            pfa2.Content.Add("Página [Page #] of [Pages #]")
             pfa2.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim gfhf As New PageHeaderFooter(Nothing, pfa2)

@@ -296,7 +296,7 @@ Partial Public Class FRM_Inventario
             AddHandler link1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim footer As DevExpress.XtraPrinting.PageFooterArea = New DevExpress.XtraPrinting.PageFooterArea()
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim pageHF As DevExpress.XtraPrinting.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
             Figura = PictureBox1.Image

@@ -275,8 +275,8 @@ Partial Public Class FRM_RelatorioComprasProdutosPedidoEntregue
             AddHandler link0.CreateMarginalHeaderArea, New DevExpress.XtraPrinting.CreateAreaEventHandler(AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea)
 
             Dim pageFooterArea1 As New DevExpress.XtraPrinting.PageFooterArea()
-            ' XtraPrinting fills {0} with the current page number and {1} with the page count.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            ' XtraPrinting fills [Page #] with the current page number and [Pages #] with the page count.
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             ' Only a footer is given here; the header comes from the handler above.

@@ -362,8 +362,8 @@ Public Class FRM_Relatorio_Estoque_Auxiliar
             AddHandler link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim footerArea As New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} is the current page number and {1} is the page count.
-            footerArea.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page number and [Pages #] is the page count.
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim hf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerArea)
 

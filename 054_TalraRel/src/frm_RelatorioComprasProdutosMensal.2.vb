@@ -205,7 +205,7 @@ Partial Public Class FRM_RelatorioComprasProdutosMensal
             AddHandler printableComponentLink1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             ' Creates the page footer.
             Dim pageFooterArea1 As New PageFooterArea()
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = BrickAlignment.Near
             Dim hfi As New PageHeaderFooter(Nothing, pageFooterArea1)
 

@@ -112,8 +112,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             AddHandler pcl.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
 
             pfa = New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is the current page and {1} is the page count, filled in for each page.
-            pfa.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page and [Pages #] is the page count, filled in for each page.
+            pfa.Content.Add("Página [Page #] of [Pages #]")
             pfa.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             ' The header slot is Nothing, so the page header comes only from the handler. The
             ' footer carries the page numbers.

@@ -651,8 +651,8 @@ Public Class FRM_Calendario_Aniversarios
             AddHandler PrLink.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
 
             Dim footerArea As PageFooterArea = New PageFooterArea()
-            ' {0} and {1} are filled with the current page number and the total page count.
-            footerArea.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the current page number and the total page count.
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = BrickAlignment.Near
 
             Dim pageHeaderFooter As PageHeaderFooter = New PageHeaderFooter(Nothing, footerArea)

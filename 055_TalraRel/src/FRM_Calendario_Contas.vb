@@ -566,7 +566,7 @@ Public Class FRM_Calendario_Contas
 
             'Rodape
             PagAreaFooter = New DevExpress.XtraPrinting.PageFooterArea()
-            PagAreaFooter.Content.Add("Página {0} of {1}")
+            PagAreaFooter.Content.Add("Página [Page #] of [Pages #]")
             PagAreaFooter.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim phf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PagAreaFooter)

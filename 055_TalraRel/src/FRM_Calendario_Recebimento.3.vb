@@ -470,7 +470,7 @@ Partial Public Class FRM_Calendario_Recebimento
             arzDataDoisRelatorio = txtDataBusca2.Text
             AddHandler Relatorio.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
             pfa = New DevExpress.XtraPrinting.PageFooterArea
-            pfa.Content.Add("Página {0} of {1}")
+            pfa.Content.Add("Página [Page #] of [Pages #]")
             pfa.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             phf = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pfa)
             Figura = PictureBox1.Image

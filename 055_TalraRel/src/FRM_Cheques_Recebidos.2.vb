@@ -322,7 +322,7 @@ Partial Public Class FRM_Cheques_Recebidos
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim footerPageArea As New DevExpress.XtraPrinting.PageFooterArea()
-            footerPageArea.Content.Add("Página {0} of {1}")
+            footerPageArea.Content.Add("Página [Page #] of [Pages #]")
             footerPageArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim hf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerPageArea)
             Figura = PictureBox1.Image

@@ -252,11 +252,11 @@ Partial Public Class FRM_Conta_Corrente_Assinada
             ' Subscribe to the CreateAreaEvent.
             AddHandler Link1.CreatePageHeaderArea, New CreateAreaEventHandler(AddressOf Link_CreatePageHeaderArea)
 
-            ' Add a page footer that contains the following text: "Página {0} of {1}".
+            ' Add a page footer that contains the following text: "Página [Page #] of [Pages #]".
             Dim footer As New PageFooterArea()
-            ' {0} and {1} are filled by the printing system with the page number and the page
+            ' [Page #] and [Pages #] are filled by the printing system with the page number and the page
             ' count.
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = BrickAlignment.Near
             Dim phf As New PageHeaderFooter(Nothing, footer)
             ' TituloRelatorio, the dates and Figura must be set before CreateDocument, because

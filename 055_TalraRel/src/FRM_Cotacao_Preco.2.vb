@@ -255,9 +255,9 @@ Partial Public Class FRM_Cotacao_Preco
             TituloRelatorio = Titulo
             AddHandler link1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim PageFooterArea As New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} and {1} are filled by XtraPrinting with the current page number and the page
+            ' [Page #] and [Pages #] are filled by XtraPrinting with the current page number and the page
             ' count.
-            PageFooterArea.Content.Add("Página {0} of {1}")
+            PageFooterArea.Content.Add("Página [Page #] of [Pages #]")
             PageFooterArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim footer As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PageFooterArea)
 

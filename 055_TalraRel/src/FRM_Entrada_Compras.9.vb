@@ -65,7 +65,7 @@ Partial Public Class FRM_Entrada_Compras
 
             AddHandler link.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
             p_foot = New DevExpress.XtraPrinting.PageFooterArea()
-            p_foot.Content.Add("Página {0} of {1}")
+            p_foot.Content.Add("Página [Page #] of [Pages #]")
             p_foot.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             phf = New PageHeaderFooter(Nothing, p_foot)
 

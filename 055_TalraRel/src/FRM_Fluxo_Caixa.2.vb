@@ -168,7 +168,7 @@ Partial Public Class FRM_Fluxo_Caixa
             AddHandler Link.CreatePageHeaderArea, New CreateAreaEventHandler(AddressOf FuncoesDados.Link_CreatePageHeaderArea)
 
             Dim footer As PageFooterArea = New PageFooterArea
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = BrickAlignment.Near
 
             Dim PageHeaderFooter As PageHeaderFooter = New PageHeaderFooter(Nothing, footer)

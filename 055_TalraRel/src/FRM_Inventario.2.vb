@@ -356,7 +356,7 @@ Partial Public Class FRM_Inventario
 
             ' Footer da Pagina
             pFooter_InvAtual = New DevExpress.XtraPrinting.PageFooterArea()
-            pFooter_InvAtual.Content.Add("Página {0} of {1}")
+            pFooter_InvAtual.Content.Add("Página [Page #] of [Pages #]")
             pFooter_InvAtual.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             pHeader_InvAtual = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pFooter_InvAtual)

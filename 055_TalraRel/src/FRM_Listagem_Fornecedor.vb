@@ -160,8 +160,8 @@ Public Class FRM_Listagem_Fornecedor
             TituloRelatorio = "Listagem de Fornecedores"
             AddHandler myLink.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim MyArea As New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} is the current page number and {1} is the total page count.
-            MyArea.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page number and [Pages #] is the total page count.
+            MyArea.Content.Add("Página [Page #] of [Pages #]")
             MyArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim phf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, MyArea)
             Figura = PictureBox1.Image

@@ -251,7 +251,7 @@ Partial Public Class FRM_Listagem_Funcionario
             AddHandler link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim pf As New PageFooterArea
-            pf.Content.Add("Página {0} of {1}")
+            pf.Content.Add("Página [Page #] of [Pages #]")
             pf.LineAlignment = BrickAlignment.Far
             ' This object supplies no page header; the header comes from the CreatePageHeaderArea
             ' handler.

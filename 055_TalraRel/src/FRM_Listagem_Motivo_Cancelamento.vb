@@ -208,7 +208,7 @@ Public Class FRM_Listagem_Motivo_Cancelamento
 
             AddHandler p1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim pfeFooter As New DevExpress.XtraPrinting.PageFooterArea
-            pfeFooter.Content.Add("Página {0} of {1}")
+            pfeFooter.Content.Add("Página [Page #] of [Pages #]")
             pfeFooter.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim phfHeaderFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pfeFooter)
 

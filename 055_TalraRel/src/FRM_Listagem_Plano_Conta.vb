@@ -203,9 +203,9 @@ Public Class FRM_Listagem_Plano_Conta
             Dim pageFooterArea1 As New DevExpress.XtraPrinting.PageFooterArea()
 
 
-            ' {0} is the current page number and {1} is the total page count, both filled in by
+            ' [Page #] is the current page number and [Pages #] is the total page count, both filled in by
             ' the printing system.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
 
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 

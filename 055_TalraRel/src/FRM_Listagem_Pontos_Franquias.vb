@@ -319,7 +319,7 @@ Public Class FRM_Listagem_Pontos_Franquias
 
 
             pageFooterArea = New DevExpress.XtraPrinting.PageFooterArea
-            pageFooterArea.Content.Add("Página {0} of {1}")
+            pageFooterArea.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             PageHeaderFooter1 = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea)
             Figura = CType(PictureBox1.Image, Bitmap)

@@ -202,7 +202,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
 
             ' Assign a PageFooterArea via the custom event arguments 
             Ftx = New PageFooterArea()
-            Ftx.Content.Add("Página {0} of {1}")
+            Ftx.Content.Add("Página [Page #] of [Pages #]")
             Ftx.LineAlignment = BrickAlignment.Near
 
 

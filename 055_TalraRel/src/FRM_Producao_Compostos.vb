@@ -183,8 +183,8 @@ Partial Public Class FRM_Producao_Compostos
 
 
             Dim footerArea As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is replaced with the current page number and {1} with the page count.
-            footerArea.Content.Add("Página {0} of {1}")
+            ' [Page #] is replaced with the current page number and [Pages #] with the page count.
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim pageHeaderFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerArea)
 

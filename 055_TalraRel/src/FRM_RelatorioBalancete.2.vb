@@ -273,8 +273,8 @@ Partial Public Class FRM_RelatorioBalancete
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler ComparacaoComponent.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim FooterArea As New PageFooterArea
-            ' {0} and {1} are filled in with the current page number and the total page count.
-            FooterArea.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled in with the current page number and the total page count.
+            FooterArea.Content.Add("Página [Page #] of [Pages #]")
             FooterArea.LineAlignment = BrickAlignment.Near
             Dim Comparacao As New PageHeaderFooter(Nothing, FooterArea)
             Figura = PictureBox1.Image

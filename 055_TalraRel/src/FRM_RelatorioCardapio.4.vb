@@ -458,8 +458,8 @@ SelecaoLojaC_OK:
             AddHandler Printer.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim pageFoote As New DevExpress.XtraPrinting.PageFooterArea()
-            ' XtraPrinting fills {0} with the current page number and {1} with the page count.
-            pageFoote.Content.Add("Página {0} of {1}")
+            ' XtraPrinting fills [Page #] with the current page number and [Pages #] with the page count.
+            pageFoote.Content.Add("Página [Page #] of [Pages #]")
             pageFoote.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim HF As DevExpress.XtraPrinting.PageHeaderFooter

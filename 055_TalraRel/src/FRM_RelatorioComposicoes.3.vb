@@ -334,7 +334,7 @@ Partial Public Class FRM_RelatorioComposicoes
                 FuncoesDados.TituloRelatorio = "Composições"
                 AddHandler pcl.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
                 footerArea = New PageFooterArea
-                footerArea.Content.Add("Página {0} of {1}")
+                footerArea.Content.Add("Página [Page #] of [Pages #]")
                 footerArea.LineAlignment = BrickAlignment.Near
                 headerFooter = New PageHeaderFooter(Nothing, footerArea)
                 FuncoesDados.Figura = CType(PictureBox1.Image, Bitmap)
@@ -371,7 +371,7 @@ Partial Public Class FRM_RelatorioComposicoes
                 FuncoesDados.TituloRelatorio = "Produtos Compostos"
                 AddHandler pcl.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
                 footerArea = New PageFooterArea
-                footerArea.Content.Add("Página {0} of {1}")
+                footerArea.Content.Add("Página [Page #] of [Pages #]")
                 footerArea.LineAlignment = BrickAlignment.Near
                 headerFooter = New PageHeaderFooter(Nothing, footerArea)
                 FuncoesDados.Figura = CType(PictureBox1.Image, Bitmap)

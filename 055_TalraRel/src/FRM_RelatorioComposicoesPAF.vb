@@ -178,7 +178,7 @@ Public Class FRM_RelatorioComposicoesPAF
             AddHandler printableLink.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim footerArea As PageFooterArea = New PageFooterArea()
 
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = BrickAlignment.Center
             Dim pageFooter As PageHeaderFooter = New PageHeaderFooter(Nothing, footerArea)
             ' PictureBox1 is never shown on screen; its image is only taken for printing.

@@ -265,9 +265,9 @@ Partial Public Class FRM_RelatorioComprasFornecedoresMensal
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler P.CreatePageHeaderArea, New CreateAreaEventHandler(AddressOf FuncoesDados.Link_CreatePageHeaderArea)
             footer = New PageFooterArea()
-            ' The placeholders {0} and {1} are filled with the current page number and the page
+            ' The placeholders [Page #] and [Pages #] are filled with the current page number and the page
             ' count.
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = BrickAlignment.Far
             header = New PageHeaderFooter(Nothing, footer)
             Figura = PictureBox1.Image

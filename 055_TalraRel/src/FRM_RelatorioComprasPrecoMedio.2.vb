@@ -254,8 +254,8 @@ Partial Public Class FRM_RelatorioComprasPrecoMedio
             Dim footerArea As New DevExpress.XtraPrinting.PageFooterArea()
 
 
-            ' {0} and {1} are filled with the current page number and the page count.
-            footerArea.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the current page number and the page count.
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
 
 
             footerArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near

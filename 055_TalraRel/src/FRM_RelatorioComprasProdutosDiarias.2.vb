@@ -252,8 +252,8 @@ Partial Public Class FRM_RelatorioComprasProdutosDiarias
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler compositeLink.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim pageFooterArea1 As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is replaced with the page number and {1} with the total page count.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            ' [Page #] is replaced with the page number and [Pages #] with the total page count.
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim phfBuilt As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)
             Figura = PictureBox1.Image

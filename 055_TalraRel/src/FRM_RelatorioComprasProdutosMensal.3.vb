@@ -268,7 +268,7 @@ Partial Public Class FRM_RelatorioComprasProdutosMensal
 
                 AddHandler Link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
                 footer = New PageFooterArea
-                footer.Content.Add("Página {0} of {1}")
+                footer.Content.Add("Página [Page #] of [Pages #]")
 
 
                 footer.LineAlignment = BrickAlignment.Near

@@ -358,8 +358,8 @@ Partial Public Class FRM_RelatorioComprasProdutosPedidoEntregue
 
             'Linha 2
             pageFooterArea1 = New DevExpress.XtraPrinting.PageFooterArea()
-            ' XtraPrinting fills {0} with the current page number and {1} with the page total.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            ' XtraPrinting fills [Page #] with the current page number and [Pages #] with the page total.
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             pageHeaderFooter1 = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)
 

@@ -45,8 +45,8 @@ Partial Public Class FRM_RelatorioConsumoClientes
 
             ' Add a page footer area, and assign text to it.
             _area = New PageFooterArea
-            ' {0} and {1} are filled in per page with the page number and the total page count.
-            _area.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled in per page with the page number and the total page count.
+            _area.Content.Add("Página [Page #] of [Pages #]")
 
             _area.LineAlignment = BrickAlignment.Near
             ' No header area is passed here because the page header comes from the
@@ -136,7 +136,7 @@ Partial Public Class FRM_RelatorioConsumoClientes
 
             ' Add a page footer area, and assign text to it.
             _area = New PageFooterArea
-            _area.Content.Add("Página {0} of {1}")
+            _area.Content.Add("Página [Page #] of [Pages #]")
 
 
             _area.LineAlignment = BrickAlignment.Near

@@ -451,7 +451,7 @@ Partial Public Class FRM_RelatorioContasaPagar
             AddHandler link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim pageFooterArea1 As PageFooterArea = New PageFooterArea()
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = BrickAlignment.Near
             Dim phf As PageHeaderFooter = New PageHeaderFooter(Nothing, pageFooterArea1)
             Figura = PictureBox1.Image

@@ -344,7 +344,7 @@ Public Class FRM_RelatorioContasaPagarComparativo
 
 
             Dim footerArea As DevExpress.XtraPrinting.PageFooterArea = New DevExpress.XtraPrinting.PageFooterArea
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim pageHeaderFooter As DevExpress.XtraPrinting.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerArea)
             FuncoesDados.Figura = CType(PictureBox1.Image, Bitmap)

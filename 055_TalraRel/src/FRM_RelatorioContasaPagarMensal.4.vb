@@ -177,7 +177,7 @@ Partial Public Class FRM_RelatorioContasaPagarMensal
 
             pageFooterArea = New DevExpress.XtraPrinting.PageFooterArea
 
-            pageFooterArea.Content.Add("Página {0} of {1}")
+            pageFooterArea.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             headerFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea)

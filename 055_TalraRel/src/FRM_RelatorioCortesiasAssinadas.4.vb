@@ -604,8 +604,8 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
             AddHandler RelatoriosTodos.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
 
             Dim pageFooterArea1 As New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} is filled with the current page number and {1} with the page count.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            ' [Page #] is filled with the current page number and [Pages #] with the page count.
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
 
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim PageHeaderFooter1 As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)

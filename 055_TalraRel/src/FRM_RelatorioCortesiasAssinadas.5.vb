@@ -41,7 +41,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
             AddHandler pls.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
 
             Dim content As New PageFooterArea
-            content.Content.Add("Página {0} of {1}")
+            content.Content.Add("Página [Page #] of [Pages #]")
             content.LineAlignment = BrickAlignment.Near
             Dim phf As New PageHeaderFooter(Nothing, content)
             FuncoesDados.Figura = PictureBox1.Image

@@ -121,8 +121,8 @@ Partial Public Class FRM_RelatorioDescontos
             FuncoesDados.arzDataDoisRelatorio = txtDataFim.Text
             AddHandler Link.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
             Dim pageFooterArea2 As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is replaced by the page number and {1} by the total page count.
-            pageFooterArea2.Content.Add("Página {0} of {1}")
+            ' [Page #] is replaced by the page number and [Pages #] by the total page count.
+            pageFooterArea2.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea2.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             ' Only a footer is set here; the page header comes from the CreatePageHeaderArea
             ' handler.

@@ -268,7 +268,7 @@ Partial Public Class FRM_RelatorioEstoqueGeral
             ' the far alignment.
             AddHandler link1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim footerArea As New PageFooterArea()
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = BrickAlignment.Far
             Dim hfs As New PageHeaderFooter(Nothing, footerArea)
             Figura = CType(PictureBox1.Image, System.Drawing.Bitmap)

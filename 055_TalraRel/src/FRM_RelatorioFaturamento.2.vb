@@ -160,7 +160,7 @@ Partial Public Class FRM_RelatorioFaturamento
             AddHandler PrintLink.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
 
             PageFooter = New DevExpress.XtraPrinting.PageFooterArea
-            PageFooter.Content.Add("Página {0} of {1}")
+            PageFooter.Content.Add("Página [Page #] of [Pages #]")
             PageFooter.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim phf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PageFooter)
 

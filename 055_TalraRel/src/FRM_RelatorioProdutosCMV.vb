@@ -327,8 +327,8 @@ Partial Public Class FRM_RelatorioProdutosCMV
             AddHandler Link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim fFooter As New PageFooterArea
-            ' {0} and {1} are filled by XtraPrinting with the current page and the page count.
-            fFooter.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled by XtraPrinting with the current page and the page count.
+            fFooter.Content.Add("Página [Page #] of [Pages #]")
             fFooter.LineAlignment = BrickAlignment.Near
 
             Dim hf As New PageHeaderFooter(Nothing, fFooter)

@@ -289,8 +289,8 @@ Sair:
 
             ' Cria um rodapé com as páginas 
             Dim pfaFooterArea As PageFooterArea = New PageFooterArea()
-            ' {0} is the current page and {1} is the total page count.
-            pfaFooterArea.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page and [Pages #] is the total page count.
+            pfaFooterArea.Content.Add("Página [Page #] of [Pages #]")
             pfaFooterArea.LineAlignment = BrickAlignment.Near
 
             ' Only the footer is set here. The header text area is left empty.

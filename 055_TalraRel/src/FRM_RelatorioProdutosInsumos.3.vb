@@ -329,8 +329,8 @@ Partial Public Class FRM_RelatorioProdutosInsumos
             AddHandler printableComponentLink1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim Footer As New PageFooterArea()
-            ' {0} is the current page number and {1} is the page count.
-            Footer.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page number and [Pages #] is the page count.
+            Footer.Content.Add("Página [Page #] of [Pages #]")
             Footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim phF As New PageHeaderFooter(Nothing, Footer)

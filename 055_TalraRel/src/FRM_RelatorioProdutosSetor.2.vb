@@ -175,7 +175,7 @@ Partial Public Class FRM_RelatorioProdutosSetor
             AddHandler link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             ' Create the page footer.
             Dim footer As PageFooterArea = New PageFooterArea()
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = BrickAlignment.Near
 
             ' Assign the page header and footer to the link.

@@ -406,8 +406,8 @@ Partial Public Class FRM_RelatorioProdutosVendidos
             Dim pageHeaderArea As PageHeaderArea = Nothing
             Dim pageFooterArea As New PageFooterArea(), pageHF As PageHeaderFooter
 
-            ' {0} and {1} are filled with the current page and the total page count.
-            pageFooterArea.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the current page and the total page count.
+            pageFooterArea.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea.LineAlignment = BrickAlignment.Near
             pageHF = New PageHeaderFooter(pageHeaderArea, pageFooterArea)
 

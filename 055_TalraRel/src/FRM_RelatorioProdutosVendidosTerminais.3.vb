@@ -395,8 +395,8 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
             AddHandler Link1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             ' Set the link's header and footer object.
             Dim PageFooterArea1 As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} and {1} are filled with the page number and the page count.
-            PageFooterArea1.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the page number and the page count.
+            PageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             PageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim PageHeaderFooter1 As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PageFooterArea1)

@@ -178,7 +178,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler Link.CreatePageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim pfHeaderArea As PageFooterArea = New PageFooterArea()
-            pfHeaderArea.Content.Add("Página {0} of {1}")
+            pfHeaderArea.Content.Add("Página [Page #] of [Pages #]")
             pfHeaderArea.LineAlignment = BrickAlignment.Near
             ' The first argument is the header and is left empty. Only the page-number footer is
             ' set here, and the header comes from the event handler.

@@ -243,7 +243,7 @@ Partial Public Class FRM_RelatorioTaxaFranquia
             AddHandler Link.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
 
             defFoot = New DevExpress.XtraPrinting.PageFooterArea()
-            defFoot.[Content].Add("Página {0} of {1}")
+            defFoot.[Content].Add("Página [Page #] of [Pages #]")
             defFoot.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             phf = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, defFoot)

@@ -363,7 +363,7 @@ Partial Public Class FRM_RelatorioTemposEntrega
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler Link1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             PF = New DevExpress.XtraPrinting.PageFooterArea()
-            PF.Content.Add("Página {0} of {1}")
+            PF.Content.Add("Página [Page #] of [Pages #]")
             PF.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             PGH = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PF)
             Figura = PictureBox1.Image
@@ -402,7 +402,7 @@ Partial Public Class FRM_RelatorioTemposEntrega
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler Link1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             PF = New DevExpress.XtraPrinting.PageFooterArea()
-            PF.Content.Add("Página {0} of {1}")
+            PF.Content.Add("Página [Page #] of [Pages #]")
             PF.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             PGH = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PF)
             Figura = PictureBox1.Image

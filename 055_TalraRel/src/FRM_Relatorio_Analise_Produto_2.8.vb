@@ -122,9 +122,9 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
                 ' must be set before that call.
                 AddHandler link.CreatePageHeaderArea, New DevExpress.XtraPrinting.CreateAreaEventHandler(AddressOf Link_CreatePageHeaderArea)
                 Dim pageFooterArea1 As New PageFooterArea()
-                ' {0} and {1} are filled by the printing system with the current page and the page
+                ' [Page #] and [Pages #] are filled by the printing system with the current page and the page
                 ' count.
-                pageFooterArea1.Content.Add("Página {0} of {1}")
+                pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
                 pageFooterArea1.LineAlignment = BrickAlignment.Far
                 Dim PageHeaderFooter1 As New PageHeaderFooter(Nothing, pageFooterArea1)
                 Figura = PictureBox1.Image

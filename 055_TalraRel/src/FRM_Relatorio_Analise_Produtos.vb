@@ -242,7 +242,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
 
             'instanciando o PageFooter somente para exibição, nao definiremos um centro
             Dim pageFooterArea As DevExpress.XtraPrinting.PageFooterArea = New DevExpress.XtraPrinting.PageFooterArea()
-            pageFooterArea.Content.Add("Página {0} of {1}")
+            pageFooterArea.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             ' The header part is Nothing, so only the footer comes from this object; the page
             ' header is drawn by the handler above.

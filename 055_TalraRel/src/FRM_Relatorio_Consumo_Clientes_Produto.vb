@@ -247,7 +247,7 @@ Public Class FRM_Relatorio_Consumo_Clientes_Produto
 
             ' Make New PageFooter area
             Dim footerArea As New DevExpress.XtraPrinting.PageFooterArea()
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             ' Make PageHeaderFooter

@@ -372,8 +372,8 @@ Public Class FRM_Relatorio_Contas_Canceladas
             ' insere pages number no footer
             '
             area = New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} is the page number and {1} is the page count.
-            area.Content.Add("Página {0} of {1}")
+            ' [Page #] is the page number and [Pages #] is the page count.
+            area.Content.Add("Página [Page #] of [Pages #]")
             area.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             pf = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, area)
 

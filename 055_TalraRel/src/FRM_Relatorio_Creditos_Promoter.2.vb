@@ -460,7 +460,7 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
             Dim pageFooterArea1 As DevExpress.XtraPrinting.PageFooterArea
             pageFooterArea1 = New DevExpress.XtraPrinting.PageFooterArea()
 
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim pageHdrFtr As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)
@@ -510,7 +510,7 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
             Dim pageFooterArea1 As DevExpress.XtraPrinting.PageFooterArea
             pageFooterArea1 = New DevExpress.XtraPrinting.PageFooterArea()
 
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim pageHdrFtr As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)

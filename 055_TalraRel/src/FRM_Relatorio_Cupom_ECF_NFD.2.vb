@@ -399,8 +399,8 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
 
 
             Footer = New PageFooterArea
-            ' {0} and {1} are filled with the page number and the page count.
-            Footer.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the page number and the page count.
+            Footer.Content.Add("Página [Page #] of [Pages #]")
             Footer.LineAlignment = BrickAlignment.Near
             pageHeaderFooter = New PageHeaderFooter(Nothing, Footer)
 

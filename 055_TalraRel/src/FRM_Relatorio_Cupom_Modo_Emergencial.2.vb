@@ -285,8 +285,8 @@ Partial Public Class FRM_Relatorio_Cupom_Modo_Emergencial
             'passando dados da empresa para imprimir
             AddHandler PStream.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim PageFooterArea1 As DevExpress.XtraPrinting.PageFooterArea = New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is the current page and {1} the page count.
-            PageFooterArea1.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page and [Pages #] the page count.
+            PageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             PageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim p As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PageFooterArea1)
             ' Figura and TituloRelatorio are set before CreateDocument, which raises the page

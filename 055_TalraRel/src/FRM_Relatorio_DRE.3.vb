@@ -82,7 +82,7 @@ Partial Public Class FRM_Relatorio_DRE
             AddHandler link1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             pfaFooter = New PageFooterArea
-            pfaFooter.Content.Add("Página {0} of {1}")
+            pfaFooter.Content.Add("Página [Page #] of [Pages #]")
             ' Far line alignment places the footer text at the bottom of its area.
             pfaFooter.LineAlignment = BrickAlignment.Far
             ' Nothing is passed for the header, so this object supplies only the footer; the page

@@ -399,8 +399,8 @@ Partial Public Class FRM_Relatorio_Diferencas_Caixa
             AddHandler PrintableComponentLink1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             pageFooterArea1 = New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} and {1} are filled with the current page number and the page count.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the current page number and the page count.
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             pageHeaderFooter1 = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)
             Figura = PictureBox1.Image

@@ -239,7 +239,7 @@ Public Class FRM_Relatorio_Estoque_Auxiliar
             AddHandler link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim PageFooter As New DevExpress.XtraPrinting.PageFooterArea()
-            PageFooter.Content.Add("Página {0} of {1}")
+            PageFooter.Content.Add("Página [Page #] of [Pages #]")
             PageFooter.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             ' Only a footer is supplied here. The header area comes from the CreatePageHeaderArea

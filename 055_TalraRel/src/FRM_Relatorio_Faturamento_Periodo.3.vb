@@ -346,7 +346,7 @@ Partial Public Class FRM_Relatorio_Faturamento_Periodo
             AddHandler Link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             pop = New DevExpress.XtraPrinting.PageFooterArea
-            pop.Content.Add("Página {0} of {1}")
+            pop.Content.Add("Página [Page #] of [Pages #]")
             pop.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             phf = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pop)

@@ -248,7 +248,7 @@ Public Class FRM_Relatorio_Fechamento_Recebido
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim footer As New DevExpress.XtraPrinting.PageFooterArea()
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim ph As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
             Figura = PictureBox1.Image

@@ -318,8 +318,8 @@ Partial Public Class FRM_Relatorio_Fechamento_Recebidos_Detalhes
             AddHandler psRel.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim footer As New PageFooterArea()
-            ' {0} and {1} are filled with the page number and the page count.
-            footer.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the page number and the page count.
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = BrickAlignment.Near
 
             Dim hf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)

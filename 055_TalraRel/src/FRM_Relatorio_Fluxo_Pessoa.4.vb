@@ -317,7 +317,7 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
 
             pahPageFooter = New PageFooterArea()
 
-            pahPageFooter.Content.Add("Página {0} of {1}")
+            pahPageFooter.Content.Add("Página [Page #] of [Pages #]")
             pahPageFooter.LineAlignment = BrickAlignment.Near
             phfPageHeaderFooter = New PageHeaderFooter(Nothing, pahPageFooter)
 

@@ -298,8 +298,8 @@ Partial Public Class FRM_Relatorio_Inventario
 
             ' custom print footer template
             Dim footerTemplate As New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} is the page number and {1} the page count, filled in when the document is built.
-            footerTemplate.Content.Add("Página {0} of {1}")
+            ' [Page #] is the page number and [Pages #] the page count, filled in when the document is built.
+            footerTemplate.Content.Add("Página [Page #] of [Pages #]")
             footerTemplate.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             ' specify Page Header and Footer 
             Dim pageTemplate As DevExpress.XtraPrinting.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerTemplate)

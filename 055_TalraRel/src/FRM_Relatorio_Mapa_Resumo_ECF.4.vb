@@ -158,7 +158,7 @@ Partial Public Class FRM_Relatorio_Mapa_Resumo_ECF
             compositeLink.Component = GridControl2
             AddHandler compositeLink.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim pfa As New DevExpress.XtraPrinting.PageFooterArea
-            pfa.Content.Add("Página {0} of {1}")
+            pfa.Content.Add("Página [Page #] of [Pages #]")
             pfa.LineAlignment = BrickAlignment.Near
             ' The header slot is Nothing because the page header comes from the
             ' CreatePageHeaderArea handler. Only the footer is built here.

@@ -679,8 +679,8 @@ Public Class FRM_Relatorio_Movimentacao_Financeira
             AddHandler link1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim pageFooterArea1 As New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} and {1} are filled with the page number and the page count.
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the page number and the page count.
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Far
             Dim pageHeaderFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)
 

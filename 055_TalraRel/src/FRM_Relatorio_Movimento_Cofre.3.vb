@@ -361,7 +361,7 @@ Partial Public Class FRM_Relatorio_Movimento_Cofre
             AddHandler link.CreatePageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
             Dim CreateFooterArea As New PageFooterArea()
-            CreateFooterArea.Content.Add("Página {0} of {1}")
+            CreateFooterArea.Content.Add("Página [Page #] of [Pages #]")
             CreateFooterArea.LineAlignment = BrickAlignment.Near
             Dim myPageHeaderFooter As New PageHeaderFooter(Nothing, CreateFooterArea)
 

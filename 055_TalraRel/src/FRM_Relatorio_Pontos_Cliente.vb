@@ -191,7 +191,7 @@ Public Class FRM_Relatorio_Pontos_Cliente
 
             AddHandler CrystalReport1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim areaFooter As New DevExpress.XtraPrinting.PageFooterArea()
-            areaFooter.Content.Add("Página {0} of {1}")
+            areaFooter.Content.Add("Página [Page #] of [Pages #]")
             areaFooter.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             ' The header part is Nothing because the page header comes from the
             ' CreatePageHeaderArea handler.

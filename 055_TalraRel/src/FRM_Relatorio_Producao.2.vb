@@ -411,7 +411,7 @@ Partial Public Class FRM_Relatorio_Producao
             AddHandler printableComponentLink1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             feet = New DevExpress.XtraPrinting.PageFooterArea()
-            feet.Content.Add("Página {0} of {1}")
+            feet.Content.Add("Página [Page #] of [Pages #]")
             feet.LineAlignment = BrickAlignment.Near
 
             HeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, feet)

@@ -525,7 +525,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
             AddHandler Link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim PageFooter As PageFooterArea = New PageFooterArea()
-            PageFooter.Content.Add("Página {0} of {1}")
+            PageFooter.Content.Add("Página [Page #] of [Pages #]")
             PageFooter.LineAlignment = BrickAlignment.Near
             Dim phfooter As PageHeaderFooter = New PageHeaderFooter(Nothing, PageFooter)
 

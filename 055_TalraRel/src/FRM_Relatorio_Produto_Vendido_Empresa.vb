@@ -276,8 +276,8 @@ Public Class FRM_Relatorio_Produto_Vendido_Empresa
             Dim footer As DevExpress.XtraPrinting.PageFooterArea
             AddHandler link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             footer = New DevExpress.XtraPrinting.PageFooterArea
-            ' {0} and {1} are filled with the current page number and the page count.
-            footer.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the current page number and the page count.
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim ps As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
             Figura = PictureBox1.Image

@@ -391,8 +391,8 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
 
             AddHandler link.CreatePageHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             pfa = New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} and {1} are filled in with the current page number and the page count.
-            pfa.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled in with the current page number and the page count.
+            pfa.Content.Add("Página [Page #] of [Pages #]")
             pfa.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             phf = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pfa)
             Figura = PictureBox1.Image

@@ -353,8 +353,8 @@ Partial Public Class FRM_Relatorio_Produtos_Clientes
             ' The page header is drawn by this handler.
             AddHandler link1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim pfHF As DevExpress.XtraPrinting.PageFooterArea = New PageFooterArea()
-            ' {0} is the current page and {1} the page count.
-            pfHF.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page and [Pages #] the page count.
+            pfHF.Content.Add("Página [Page #] of [Pages #]")
             pfHF.LineAlignment = BrickAlignment.Near
 
             Dim hf As PageHeaderFooter = New PageHeaderFooter(Nothing, pfHF)

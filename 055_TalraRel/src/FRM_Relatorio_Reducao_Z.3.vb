@@ -303,7 +303,7 @@ Partial Public Class FRM_Relatorio_Reducao_Z
             AddHandler link1.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
 
             pfaTemp = New PageFooterArea
-            pfaTemp.Content.Add("Página {0} of {1}")
+            pfaTemp.Content.Add("Página [Page #] of [Pages #]")
             pfaTemp.LineAlignment = BrickAlignment.Near
 
             pageHF = New PageHeaderFooter(Nothing, pfaTemp)

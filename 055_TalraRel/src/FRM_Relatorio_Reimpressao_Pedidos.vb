@@ -263,7 +263,7 @@ Public Class FRM_Relatorio_Reimpressao_Pedidos
             ' Create a page footer area which has one entry  
             ' and is aligned to the near (left) margin.
             Dim footer As PageFooterArea = New PageFooterArea()
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = BrickAlignment.Near
             '' Set the header and footer to the link.
             Dim headerFooter As PageHeaderFooter = New PageHeaderFooter(Nothing, footer)

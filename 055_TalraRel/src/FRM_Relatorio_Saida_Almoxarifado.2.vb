@@ -422,7 +422,7 @@ Partial Public Class FRM_Relatorio_Saida_Almoxarifado
             AddHandler printableComponentLink1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim pageFooterArea1 As PageFooterArea = New PageFooterArea()
-            pageFooterArea1.Content.Add("Página {0} of {1}")
+            pageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             pageFooterArea1.LineAlignment = BrickAlignment.Near
 
             Dim pfgh As PageHeaderFooter = New PageHeaderFooter(Nothing, pageFooterArea1)

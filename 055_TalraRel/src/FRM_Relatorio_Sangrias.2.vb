@@ -396,7 +396,7 @@ Partial Public Class FRM_Relatorio_Sangrias
             AddHandler PrintableComponentLink1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim pfa As PageFooterArea = New PageFooterArea()
-            pfa.Content.Add("Página {0} of {1}")
+            pfa.Content.Add("Página [Page #] of [Pages #]")
             pfa.LineAlignment = BrickAlignment.Near
 
             Dim phf As PageHeaderFooter = New PageHeaderFooter(Nothing, pfa)

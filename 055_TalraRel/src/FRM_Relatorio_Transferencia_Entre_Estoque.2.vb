@@ -393,8 +393,8 @@ Partial Public Class FRM_Relatorio_Transferencia_Entre_Estoque
             ' page header area is built.
             AddHandler Painel.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             PageFooter = New PageFooterArea()
-            ' {0} is the current page and {1} the total page count.
-            PageFooter.Content.Add("Página {0} of {1}")
+            ' [Page #] is the current page and [Pages #] the total page count.
+            PageFooter.Content.Add("Página [Page #] of [Pages #]")
             PageFooter.LineAlignment = BrickAlignment.Near
             HeaderFooter = New PageHeaderFooter(Nothing, PageFooter)
 

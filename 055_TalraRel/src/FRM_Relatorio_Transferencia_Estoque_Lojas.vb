@@ -343,9 +343,9 @@ Partial Public Class FRM_Relatorio_Transferencia_Estoque_Lojas
             AddHandler link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim Rodape As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} and {1} are filled by the printing system with the current page number and the
+            ' [Page #] and [Pages #] are filled by the printing system with the current page number and the
             ' page count.
-            Rodape.Content.Add("Página {0} of {1}")
+            Rodape.Content.Add("Página [Page #] of [Pages #]")
             Rodape.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim CabecalhoRodape As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, Rodape)

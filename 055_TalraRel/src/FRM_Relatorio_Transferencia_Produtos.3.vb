@@ -285,7 +285,7 @@ Partial Public Class FRM_Relatorio_Transferencia_Produtos
             AddHandler Link1.CreatePageHeaderArea, AddressOf FuncoesDados.Link_CreatePageHeaderArea
 
             area = New DevExpress.XtraPrinting.PageFooterArea()
-            area.Content.Add("Página {0} of {1}")
+            area.Content.Add("Página [Page #] of [Pages #]")
             area.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Header = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, area)

@@ -402,8 +402,8 @@ Partial Public Class FRM_Relatorio_Vendas_Produtos_e_Adicionais
             AddHandler PrintableComponentLink1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             PageFooterArea1 = New PageFooterArea()
-            ' {0} and {1} are filled with the current page number and the page count.
-            PageFooterArea1.Content.Add("Página {0} of {1}")
+            ' [Page #] and [Pages #] are filled with the current page number and the page count.
+            PageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             PageFooterArea1.LineAlignment = BrickAlignment.Near
 
             PageHeaderFooter1 = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PageFooterArea1)

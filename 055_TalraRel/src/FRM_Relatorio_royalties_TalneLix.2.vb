@@ -292,7 +292,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
             link.Component = GridControl1 : TituloRelatorio = "Venda de Produtos"
             AddHandler link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim footer As New DevExpress.XtraPrinting.PageFooterArea()
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim phf As DevExpress.XtraPrinting.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
             Dim phfheader As DevExpress.XtraPrinting.BrickGraphics

@@ -271,9 +271,9 @@ Public Class FRM_RelatoriodeErros
 
             Dim myFooterArea As DevExpress.XtraPrinting.PageFooterArea
             myFooterArea = New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} and {1} are filled with the page number and the page count when the document is
+            ' [Page #] and [Pages #] are filled with the page number and the page count when the document is
             ' built.
-            myFooterArea.Content.Add("Página {0} of {1}")
+            myFooterArea.Content.Add("Página [Page #] of [Pages #]")
             myFooterArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim myHeaderFooter As DevExpress.XtraPrinting.PageHeaderFooter

@@ -248,8 +248,8 @@ Partial Public Class FRM_Saida_Almoxarifado
             AddHandler Link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim PageFooterArea1 As New PageFooterArea()
-            ' XtraPrinting fills {0} and {1} with the page number and page count.
-            PageFooterArea1.Content.Add("Página {0} of {1}")
+            ' XtraPrinting fills [Page #] and [Pages #] with the page number and page count.
+            PageFooterArea1.Content.Add("Página [Page #] of [Pages #]")
             PageFooterArea1.LineAlignment = BrickAlignment.Near
             Dim pageHeaderFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PageFooterArea1)
 

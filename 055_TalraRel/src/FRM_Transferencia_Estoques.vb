@@ -164,7 +164,7 @@ Partial Public Class FRM_Transferencia_Estoques
 
             PageFooterAreaBlockAdquirente = New PageFooterArea()
 
-            PageFooterAreaBlockAdquirente.Content.Add("Página {0} of {1}")
+            PageFooterAreaBlockAdquirente.Content.Add("Página [Page #] of [Pages #]")
             PageFooterAreaBlockAdquirente.LineAlignment = BrickAlignment.Near
 
             PageHeaderFooterAdquirente = New PageHeaderFooter(Nothing, PageFooterAreaBlockAdquirente)

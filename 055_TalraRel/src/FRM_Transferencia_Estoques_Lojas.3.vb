@@ -204,7 +204,7 @@ Partial Public Class FRM_Transferencia_Estoques_Lojas
             Dim footerArea1 As New DevExpress.XtraPrinting.PageFooterArea()
 
             '-----Add text strings and built-in fields to the footerArea template
-            footerArea1.Content.Add("Página {0} of {1}")
+            footerArea1.Content.Add("Página [Page #] of [Pages #]")
             footerArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             Dim header As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerArea1)

@@ -32,9 +32,9 @@ Partial Public Class FRM_Visualiza_Cupons
             AddHandler printLink.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             'Definimos o rodapé
             Dim footerArea As New PageFooterArea()
-            ' XtraPrinting fills {0} with the current page number and {1} with the total page
+            ' XtraPrinting fills [Page #] with the current page number and [Pages #] with the total page
             ' count.
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = BrickAlignment.Near
             Dim footer As New PageHeaderFooter(Nothing, footerArea)
 

@@ -159,7 +159,7 @@ Public Class FrmRelatoriosPersonalizadosEstoque
             AddHandler PrintableComponentLink.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim footer As New DevExpress.XtraPrinting.PageFooterArea
-            footer.Content.Add("Página {0} of {1}")
+            footer.Content.Add("Página [Page #] of [Pages #]")
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Center
             Dim headerFooter As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
 

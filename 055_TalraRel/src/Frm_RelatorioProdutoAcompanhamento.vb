@@ -187,8 +187,8 @@ Public Class FRM_RelatorioProdutoAcompanhamento
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler MyImprimeGrafico.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             Dim PageFooterArea2 As New DevExpress.XtraPrinting.PageFooterArea()
-            ' {0} is replaced by the page number and {1} by the page count.
-            PageFooterArea2.Content.Add("Página {0} of {1}")
+            ' [Page #] is replaced by the page number and [Pages #] by the page count.
+            PageFooterArea2.Content.Add("Página [Page #] of [Pages #]")
             PageFooterArea2.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim yoobee As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PageFooterArea2)
             Figura = CType(PictureBox1.Image, Bitmap) '-- Figura

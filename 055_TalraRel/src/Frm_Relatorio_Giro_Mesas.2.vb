@@ -292,8 +292,8 @@ Partial Public Class FRM_Relatorio_Giro_Mesas
 
             'Cria Rodapé
             Footer = New DevExpress.XtraPrinting.PageFooterArea()
-            ' The printing system fills {0} with the page number and {1} with the page count.
-            Footer.Content.Add("Página {0} of {1}")
+            ' The printing system fills [Page #] with the page number and [Pages #] with the page count.
+            Footer.Content.Add("Página [Page #] of [Pages #]")
             Footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             x = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, Footer)

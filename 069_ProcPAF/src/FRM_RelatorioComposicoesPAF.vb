@@ -210,9 +210,9 @@ Public Class FRM_RelatorioComposicoesPAF
             AddHandler link.CreateInnerPageHeaderArea, AddressOf FuncoesAuxiliares.Link_CreateInnerPageHeaderArea
 
             footerArea = New PageFooterArea()
-            ' {0} is the page number and {1} the page count, so page 3 of 12 prints as "Página 3
+            ' [Page #] is the page number and [Pages #] the page count, so page 3 of 12 prints as "Página 3
             ' of 12".
-            footerArea.Content.Add("Página {0} of {1}")
+            footerArea.Content.Add("Página [Page #] of [Pages #]")
             footerArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
 
             ' Only a footer is given here. The header comes from the inner page header handler.
