@@ -51,7 +51,6 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             Dim cmdSourceSql As New SqlClient.SqlCommand(SQLCONSULTA, conSourceSql)
 
 
-
             resSourceSql = cmdSourceSql.ExecuteReader
 
             ' instanciando os objetos para conexao
@@ -212,7 +211,6 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             Dim cmdSourceSql As New SqlClient.SqlCommand(SQLCONSULTA, conSourceSql)
 
 
-
             resSourceSql = cmdSourceSql.ExecuteReader
 
             ' instanciando os objetos para conexao
@@ -356,7 +354,6 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             Dim cmdSourceSql As New SqlClient.SqlCommand(SQLCONSULTA, conSourceSql)
 
 
-
             resSourceSql = cmdSourceSql.ExecuteReader
 
             ' instanciando os objetos para conexao
@@ -498,7 +495,6 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
 
             Dim SQLCONSULTA As String = "SELECT " & nFields & " FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[EstoqueIPI] WHERE [LOJA] = " & arqLoja
             Dim cmdSourceSql As New SqlClient.SqlCommand(SQLCONSULTA, conSourceSql)
-
 
 
             resSourceSql = cmdSourceSql.ExecuteReader
