@@ -112,15 +112,11 @@ Public Class FRM_Quantidade
 
     Private Sub btnOk_Touch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOk_Touch.Click
 
-        If Me.txtQtd.Text = "" Then
+        Dim valor As Double
+        If Not Double.TryParse(Me.txtQtd.Text, valor) Then
             MessageBox.Show("Informar a quantidade desperdiçada! " & Environment.NewLine & "Refaça a operação!", Config.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         Else
-            Dim valor As Double
-            If Not Double.TryParse(Me.txtQtd.Text, valor) Then
-                MessageBox.Show("Informar a quantidade desperdiçada! " & Environment.NewLine & "Refaça a operação!", Config.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Exit Sub
-            End If
             Quantidade = valor
         End If
 
