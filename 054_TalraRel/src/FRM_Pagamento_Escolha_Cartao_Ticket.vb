@@ -164,25 +164,25 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
             ListViewObs.Items.Clear()
 
             Using con As New SqlConnection(Configuracoes.Config.ConexaoDados)
-            Dim sde As SqlDataReader
-            ' The command text is the procedure name set by MontaTelaCartao or MontaTelaTicket
-            ' (its trailing space separates name from arguments), then the store code and a
-            ' second, empty quoted argument.
-            Dim cmd As New SqlCommand(Sqlinsert & Formata_Numerico_Dados(ConfigLoja) & ",'" & "'", con)
-            con.Open()
-            sde = cmd.ExecuteReader()
-            Using sde
+                Dim sde As SqlDataReader
+                ' The command text is the procedure name set by MontaTelaCartao or MontaTelaTicket
+                ' (its trailing space separates name from arguments), then the store code and a
+                ' second, empty quoted argument.
+                Dim cmd As New SqlCommand(Sqlinsert & Formata_Numerico_Dados(ConfigLoja) & ",'" & "'", con)
+                con.Open()
+                sde = cmd.ExecuteReader()
+                Using sde
 
-            While sde.Read()
-                ' NomeCampo and NomeCampo2 must match column names in the procedure's result, or
-                ' the read throws and lands in the outer Catch. Seleciona_Item_ListView reads an
-                ' item's Text as the name and SubItems(1) as the code, so GradeTicketTEFADD's row
-                ' layout must match that.
-                If GradeTicketTEFADD(Me.ListViewObs, CStr(sde(NomeCampo)), CStr(sde(NomeCampo2))) = False Then
-                    Return False
-                End If
-            End While
-            End Using
+                    While sde.Read()
+                        ' NomeCampo and NomeCampo2 must match column names in the procedure's result, or
+                        ' the read throws and lands in the outer Catch. Seleciona_Item_ListView reads an
+                        ' item's Text as the name and SubItems(1) as the code, so GradeTicketTEFADD's row
+                        ' layout must match that.
+                        If GradeTicketTEFADD(Me.ListViewObs, CStr(sde(NomeCampo)), CStr(sde(NomeCampo2))) = False Then
+                            Return False
+                        End If
+                    End While
+                End Using
             End Using
 
             Try
