@@ -22,8 +22,9 @@ Partial Public Class FRM_Pagamento
     Public Function FrmLoad() As Boolean
 
         ' Loads the payment screen for one sale. It returns False when loading stops early: touch
-        ' keyboard failure, split-discount query failure or card-list failure. This call runs
-        ' before the Try, so an exception here reaches the caller instead of being logged below.
+        ' keyboard failure, split-discount query failure, card-list failure or, for NFe, coupon
+        ' number failure. This call runs before the Try, so an exception here reaches the caller
+        ' instead of being logged below.
         parametrizacaoControleFidelidadeWeb()
         'SE FOR TERMINAL, CONECTA BASE LOCAL, SENAO BASE ON LINE
 
