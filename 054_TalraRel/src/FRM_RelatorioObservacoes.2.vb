@@ -218,7 +218,7 @@ Partial Public Class FRM_RelatorioObservacoes
 
     End Sub
 
-    Private Sub GridView1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridView1.KeyUp
+    Private Sub GridView1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridView1.KeyDown
 
         ' Both grid handlers check for rows before CarregaProdutos, since it reads the focused row
         ' of GridView1.
@@ -231,6 +231,8 @@ Partial Public Class FRM_RelatorioObservacoes
         ' grid as it is.
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up Then
 
+            If e.KeyCode = Keys.Down Then GridView1.MoveNext() : e.Handled = True
+            If e.KeyCode = Keys.Up Then GridView1.MovePrev() : e.Handled = True
             CarregaProdutos(True)
         End If
     End Sub
