@@ -358,7 +358,7 @@ FIM:
             GridControl2.DataSource = Nothing
 
             ' The product grid is rebuilt on every commission rebuild, so both grids always share
-            ' the same store, date and period grouping.
+            ' the same store and period grouping.
             ConfiguraColunas2()
 
             Dim CONTGROUP As Integer
@@ -519,20 +519,6 @@ FIM:
             ColNomeAtendente.Group()
             ColNomeAtendente.Visible = False
             CONTGROUP = CONTGROUP + 1
-
-            'DATA
-            Dim DataProdutoCol As DevExpress.XtraGrid.Columns.GridColumn = GridView2.Columns(ColDataCaixa.FieldName)
-            If DataProdutoCol IsNot Nothing Then
-                If ChkData.Checked = True Then
-                    DataProdutoCol.Visible = True
-                    DataProdutoCol.GroupIndex = CONTGROUP
-                    DataProdutoCol.Group()
-                    DataProdutoCol.Visible = False
-                    CONTGROUP = CONTGROUP + 1
-                Else
-                    DataProdutoCol.Visible = False
-                End If
-            End If
 
             'periodo
             If chkPeriodo.Checked = True Then
