@@ -609,7 +609,6 @@ Public Class FRM_Lanca_Produto_Cortesia_Cliente
 
             ' The list is cleared only after every row was sent successfully.
             Call LimpaCampos()
-            Call DesbloqueiaMenus()
             Call LimpaeFoco(txtCodigoProduto, False)
 
             Me.Cursor = Cursors.Default
