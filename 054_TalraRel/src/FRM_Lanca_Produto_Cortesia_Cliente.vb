@@ -490,7 +490,6 @@ Public Class FRM_Lanca_Produto_Cortesia_Cliente
             Next
 
             LimpaCampos()
-            DesbloqueiaMenus()
             FuncoesDados.LimpaeFoco(Me.txtCodigoProduto, False)
 
             Me.Cursor = System.Windows.Forms.Cursors.Default
