@@ -174,7 +174,7 @@ Partial Public Class FRM_Orcamento
                     ' Example: Preco 10, typed 8, quantity 3 gives ValorDesconto 6 and a unit
                     ' subtotal of 8.
                     Dim PartidaDesconto As Decimal = ItemAtual.ValorDesconto
-                    If ItemAtual.Quantidade > 1 Then
+                    If ItemAtual.Quantidade <> 1 Then
                         ItemAtual.ValorDesconto = CDec(ItemAtual.ValorDesconto * ItemAtual.Quantidade)
                     End If
 
