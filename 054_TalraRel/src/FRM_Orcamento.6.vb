@@ -454,9 +454,11 @@ Partial Public Class FRM_Orcamento
 #End Region
 
     Private Sub FRM_Orcamento_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Every way this form closes, including each path in CloseFRM, puts the shared online
-        ' stock setting back to the value kept in estoqueOnlineTemp.
-        Config.Config_Vendas_Baixar_Estoque_OnLine = estoqueOnlineTemp
+        ' Every way this form closes once it has loaded, including each path in CloseFRM, puts
+        ' the shared online stock setting back to the value kept in estoqueOnlineTemp.
+        If carregouForm Then
+            Config.Config_Vendas_Baixar_Estoque_OnLine = estoqueOnlineTemp
+        End If
     End Sub
 
 End Class
