@@ -98,8 +98,9 @@ Partial Public Class FRM_RelatorioComissoes
 #Region "Formularios"
     Private Sub FRM_RelatorioComissoes_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            ' This runs on every repaint, so focus goes back to the start date each time the form
-            ' is painted. Errors here are ignored.
+            ' This runs on the first paint only, so focus goes to the start date once. Errors here
+            ' are ignored.
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComissoes_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
 

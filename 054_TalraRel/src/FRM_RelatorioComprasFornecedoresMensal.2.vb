@@ -289,6 +289,7 @@ Partial Public Class FRM_RelatorioComprasFornecedoresMensal
 
     Private Sub FRM_RelatorioComprasFornecedoresMensal_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComprasFornecedoresMensal_Paint
             txtDataInicio.Focus()
 
         Catch ex As Exception

@@ -556,6 +556,7 @@ Partial Public Class FRM_RelatorioConsumoClientes
 
         Try
 
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioConsumoClientes_Paint
             LimpaeFoco(Me.txtDataInicio, False)
 
         Catch ex As Exception
