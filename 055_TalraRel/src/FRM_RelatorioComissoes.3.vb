@@ -88,6 +88,7 @@ Partial Public Class FRM_RelatorioComissoes
     ''' </summary>
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComissoes_Paint
             Me.txtDataInicio.Focus()
         Catch ex As Exception
         End Try

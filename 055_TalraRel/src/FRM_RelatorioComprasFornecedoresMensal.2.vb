@@ -298,8 +298,8 @@ Partial Public Class FRM_RelatorioComprasFornecedoresMensal
     Private Sub FRM_RelatorioComprasFornecedoresMensal_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
 
         Try
-            ' This runs on every repaint, so focus returns to the year field whenever the form
-            ' redraws.
+            ' This runs on the first paint only, so focus goes to the year field once.
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComprasFornecedoresMensal_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

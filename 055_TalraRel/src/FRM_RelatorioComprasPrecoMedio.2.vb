@@ -293,6 +293,7 @@ Partial Public Class FRM_RelatorioComprasPrecoMedio
 
     Private Sub FRM_RelatorioComprasPrecoMedio_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComprasPrecoMedio_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
 

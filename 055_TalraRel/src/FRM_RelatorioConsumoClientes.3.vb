@@ -411,6 +411,7 @@ Partial Public Class FRM_RelatorioConsumoClientes
 
     Private Sub FRM_RelatorioConsumoClientes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioConsumoClientes_Paint
             Call LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try
