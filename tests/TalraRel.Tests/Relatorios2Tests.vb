@@ -90,7 +90,7 @@ Public Class Relatorios2Tests
     End Function
 
     ' Report 20, Compras de Produtos (Pedidos Entregues): each delivered item of the period
-    ' with its price, value and taxes; not a deleted one
+    ' with its price, value, taxes and delivery date; not a deleted one
     <Fact>
     Public Sub Relatorio20PedidosEntregues()
         Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade Compra], [Preço]) VALUES (993220, 1, 'TESTE REL2 FARINHA', 'KG', 9)")
@@ -107,20 +107,7 @@ Public Class Relatorios2Tests
                 Assert.Equal(40D, CDec(Valor(t, "GridView2", l(0), "Valor")))
                 Assert.Equal(18D, CDec(Valor(t, "GridView2", l(0), "Alíquota ICMS")))
                 Assert.Equal(2.5D, CDec(Valor(t, "GridView2", l(0), "Valor Frete")))
-            End Sub)
-        Assert.Empty(mensagens)
-    End Sub
-
-    ' Report 20, Compras de Produtos (Pedidos Entregues): the delivery date shows as a date
-    <Fact>
-    Public Sub Relatorio20MostraADataDeEntrega()
-        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade Compra], [Preço]) VALUES (993220, 1, 'TESTE REL2 FARINHA', 'KG', 9)")
-        Ambiente.Consulta("INSERT INTO [Pedidos Compras Entregues] ([CÓDIGO PRODUTO], [Loja], [Fornecedor], [Deletado], [Data Entrega], [Nº Pedido], [NF], [Quantidade Entregue], [Preço], [Valor]) VALUES (993220, 1, 'TESTE REL2 MOINHO', 0, '" & Dia & "', 993220, '5501', 10, 4, 40)")
-        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComprasProdutosPedidoEntregue)("20",
-            Sub(t)
-                Filtra(t, CDate(Dia), CDate(Dia))
-                Dim l = Linhas(t, "GridView2", "Fornecedor", "TESTE REL2 MOINHO")
-                Assert.Equal(CDate(Dia).ToShortDateString(), CType(Tela.Membro(t, "GridView2"), GridView).GetRowCellDisplayText(l.Single(), "Data Entrega"))
+                Assert.Equal(CDate(Dia).ToShortDateString(), CType(Tela.Membro(t, "GridView2"), GridView).GetRowCellDisplayText(l(0), "Data Entrega"))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
