@@ -79,13 +79,14 @@ Public Class Vendas2Tests
     End Sub
 
     ' The counter sale's empty Enter opens its payment with the sale's total, and cash
-    ' above it shows the change
+    ' above it shows the change; Enter in the card field left empty passes on to the ticket field
     <Fact>
     Public Sub BalcaoAbrePagamentoComTroco()
         Tela.Pdv(Caixa)
         ComCLS.FrmVenda = "Balcão"
         Dim total As String = "não abriu"
         Dim troco As String = ""
+        Dim foco As String = ""
         Dim relogio As New Timer With {.Interval = 300}
         AddHandler relogio.Tick, Sub()
                                      For Each f In Application.OpenForms.OfType(Of FRM_Pagamento)().Where(Function(x) x.Visible).ToList()
@@ -94,6 +95,9 @@ Public Class Vendas2Tests
                                          CType(Membro(f, "txtDinheiro"), Control).Text = "20,00"
                                          Application.DoEvents()
                                          troco = f.txtTrocoDiferenca.Text
+                                         CType(Membro(f, "txtCartao"), Control).Text = ""
+                                         f.GetType().GetMethod("txtCartao_KeyDown", Flags).Invoke(f, {Nothing, New KeyEventArgs(Keys.Enter)})
+                                         foco = CStr(Membro(f, "ObjFoco"))
                                          ' the screen closes through its Fim only: let the test's close through
                                          f.GetType().GetField("AllowClose", Flags).SetValue(f, True)
                                          f.Close()
@@ -121,44 +125,6 @@ Public Class Vendas2Tests
             End Sub)
         Assert.True(total.Contains("11,50"), total & ": " & String.Join(" / ", mensagens))
         Assert.Contains("8,50", troco)
-    End Sub
-
-    ' On the counter sale's payment, Enter in the card field left empty passes on to the
-    ' ticket field
-    <Fact>
-    Public Sub BalcaoPagamentoCartaoVazioPassaAoTicket()
-        Tela.Pdv(Caixa)
-        ComCLS.FrmVenda = "Balcão"
-        Dim foco As String = "não abriu"
-        Dim relogio As New Timer With {.Interval = 300}
-        AddHandler relogio.Tick, Sub()
-                                     For Each f In Application.OpenForms.OfType(Of FRM_Pagamento)().Where(Function(x) x.Visible).ToList()
-                                         relogio.Stop()
-                                         CType(Membro(f, "txtCartao"), Control).Text = ""
-                                         f.GetType().GetMethod("txtCartao_KeyDown", Flags).Invoke(f, {Nothing, New KeyEventArgs(Keys.Enter)})
-                                         foco = CStr(Membro(f, "ObjFoco"))
-                                         f.GetType().GetField("AllowClose", Flags).SetValue(f, True)
-                                         f.Close()
-                                     Next
-                                 End Sub
-        Dim mensagens = Tela.Abre(Of FRM_Vendas_Balcao)(Sub() FuncoesDados.FrmVendaBalcao(Nothing, False),
-            Sub(t)
-                Dim digita = Sub(texto As String)
-                                 If texto IsNot Nothing Then CType(Membro(t, "txtInputDado"), Control).Text = texto
-                                 If texto <> "" AndAlso CType(Membro(t, "lblOperacoes"), Control).Text = "Código" Then t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
-                                 t.AnalisaEnter(False)
-                                 Application.DoEvents()
-                             End Sub
-                Try
-                    digita(CStr(Produto1))
-                    digita(Nothing)
-                    relogio.Start()
-                    digita("")
-                Finally
-                    relogio.Dispose()
-                    t.GetType().GetField("AllowClose", Flags).SetValue(t, True)
-                End Try
-            End Sub)
         Assert.True(foco = "TICKET", foco & ": " & String.Join(" / ", mensagens))
     End Sub
 
