@@ -28,7 +28,7 @@ Public Class CaixaTests
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Abertura Controle]; DELETE FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Nº Cupons Zerados] WHERE [Nº Caixa] = 9; DELETE FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA'; DELETE FROM [Caixas em Uso] WHERE [Numero Caixa] = 9")
+        Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Abertura Controle]; DELETE FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Nº Cupons Zerados] WHERE [Nº Caixa] = 9; DELETE FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA'; DELETE FROM [Caixas em Uso] WHERE [Numero Caixa] = 9; DELETE FROM [Caixa Local] WHERE [Nº Cupom] = 99909")
     End Sub
 
     ' The register opens with the float typed on its screen
@@ -130,26 +130,22 @@ Public Class CaixaTests
     Public Sub FechamentoTiraSangriaUmaVezDoDinheiro()
         Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 120, 'TESTE CAIXA', 1, 9, '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
         Ambiente.Consulta("INSERT INTO [Caixa Local] ([Nº Cupom], [tipo pagamento], [valor total], [Valor Apurado], [sangria], [nº caixa], [Loja], [Informativo_Cancelamento]) VALUES (99909, 'DINHEIRO', 100, 0, 0, '9', 1, 0), (99909, 'DINHEIRO', 50, 0, 0, '9', 1, 1), (99909, 'SANGRIA DINHEIRO', 30, 0, 1, '9', 1, 0)")
-        Try
-            Dim tela As New FRM_Fechamento_Caixa_New
-            Dim dinheiro As Decimal = -1
-            Dim relogio As New Timer With {.Interval = 300}
-            AddHandler relogio.Tick, Sub()
-                                         If Not tela.Visible Then Return
-                                         relogio.Stop()
-                                         Dim grade = CType(Membro(tela, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
-                                         dinheiro = Enumerable.Range(0, grade.DataRowCount).Where(Function(i) CStr(grade.GetRowCellValue(i, "Tipo Pagamento")) = "DINHEIRO").Sum(Function(i) CDec(grade.GetRowCellValue(i, "Total")))
-                                         tela.Close()
-                                     End Sub
-            relogio.Start()
-            Dim mensagens = Respondendo(Sub() tela.ShowDialog())
-            relogio.Dispose()
-            ' 100 + 50 - 30 here, with what other rows of the till's tables add
-            Dim esperado = CDec(Ambiente.Consulta("SELECT (SELECT SUM([valor total]) FROM [Caixa Local] WHERE [tipo pagamento] = 'DINHEIRO') - (SELECT SUM([valor total]) FROM [Caixa Local] WHERE [tipo pagamento] = 'SANGRIA DINHEIRO') - (SELECT ISNULL(SUM([Valor]), 0) FROM [Sangrias Local] WHERE [Tipo Pagamento] = 'DINHEIRO')").Rows(0)(0))
-            Assert.True(dinheiro = esperado, dinheiro & " <> " & esperado & ": " & String.Join(" / ", mensagens))
-        Finally
-            Ambiente.Consulta("DELETE FROM [Caixa Local] WHERE [Nº Cupom] = 99909")
-        End Try
+        Dim tela As New FRM_Fechamento_Caixa_New
+        Dim dinheiro As Decimal = -1
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     If Not tela.Visible Then Return
+                                     relogio.Stop()
+                                     Dim grade = CType(Membro(tela, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                                     dinheiro = Enumerable.Range(0, grade.DataRowCount).Where(Function(i) CStr(grade.GetRowCellValue(i, "Tipo Pagamento")) = "DINHEIRO").Sum(Function(i) CDec(grade.GetRowCellValue(i, "Total")))
+                                     tela.Close()
+                                 End Sub
+        relogio.Start()
+        Dim mensagens = Respondendo(Sub() tela.ShowDialog())
+        relogio.Dispose()
+        ' 100 + 50 - 30 here, with what other rows of the till's tables add
+        Dim esperado = CDec(Ambiente.Consulta("SELECT (SELECT SUM([valor total]) FROM [Caixa Local] WHERE [tipo pagamento] = 'DINHEIRO') - (SELECT SUM([valor total]) FROM [Caixa Local] WHERE [tipo pagamento] = 'SANGRIA DINHEIRO') - (SELECT ISNULL(SUM([Valor]), 0) FROM [Sangrias Local] WHERE [Tipo Pagamento] = 'DINHEIRO')").Rows(0)(0))
+        Assert.True(dinheiro = esperado, dinheiro & " <> " & esperado & ": " & String.Join(" / ", mensagens))
     End Sub
 
     ' A closing's zipped tape, listed by Caixa ▸ Reimprime Fechamentos, is sent to the

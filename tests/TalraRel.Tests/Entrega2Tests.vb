@@ -34,7 +34,7 @@ Public Class Entrega2Tests
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Código Cliente] = 99902; DELETE FROM [Funcionários] WHERE [Código Funcionário] = 99902; DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 99902; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 292; DELETE FROM [Estoque] WHERE [Nome Produto] = 'TESTE TAXA SAIDA'; DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = 99902 OR [Código Cliente] = 99902")
+        Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Código Cliente] = 99902; DELETE FROM [Funcionários] WHERE [Código Funcionário] = 99902; DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 99902; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 292; DELETE FROM [Estoque] WHERE [Nome Produto] = 'TESTE TAXA SAIDA'; DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = 99902 OR [Código Cliente] = 99902; DELETE FROM [pedido] WHERE [Codigo] = 99902")
     End Sub
 
     ' the prompt's Enter, as the operator presses it on the delivery screen
@@ -151,22 +151,18 @@ Public Class Entrega2Tests
     Public Sub RecebimentoDoEntregadorValorPorPedido()
         Ambiente.Consulta("INSERT INTO [pedido] ([Codigo], [Loja], [Código Cliente], [Subtotal], [Taxa Entrega], [Desconto], [SubtotalCupom], [Forma Pagamento]) VALUES " &
                           "(99902, 1, 1, 50, '5', 2, 50, 'DINHEIRO'), (99902, 1, 2, 30, NULL, NULL, 30, 'DINHEIRO')")
-        Try
-            Dim valores As New Dictionary(Of Integer, Decimal)
-            Dim mensagens = Tela.Abre(Of FRM_Recebimento_Motoqueiro)(Sub() FuncoesDados.TelaRec_Entregador(""),
-                Sub(t)
-                    CType(Tela.Membro(t, "txtCodigo"), Control).Text = "99902"
-                    t.GetType().GetMethod("BuscaEntregador", Tela.Flags).Invoke(t, Nothing)
-                    Dim vista = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
-                    For i = 0 To vista.DataRowCount - 1
-                        valores(CInt(vista.GetRowCellValue(i, "Código Cliente"))) = CDec(vista.GetRowCellValue(i, "Subtotal"))
-                    Next
-                End Sub)
-            Assert.True(valores.Count = 2, String.Join(" / ", mensagens))
-            Assert.Equal(30D, valores(2))
-        Finally
-            Ambiente.Consulta("DELETE FROM [pedido] WHERE [Codigo] = 99902")
-        End Try
+        Dim valores As New Dictionary(Of Integer, Decimal)
+        Dim mensagens = Tela.Abre(Of FRM_Recebimento_Motoqueiro)(Sub() FuncoesDados.TelaRec_Entregador(""),
+            Sub(t)
+                CType(Tela.Membro(t, "txtCodigo"), Control).Text = "99902"
+                t.GetType().GetMethod("BuscaEntregador", Tela.Flags).Invoke(t, Nothing)
+                Dim vista = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                For i = 0 To vista.DataRowCount - 1
+                    valores(CInt(vista.GetRowCellValue(i, "Código Cliente"))) = CDec(vista.GetRowCellValue(i, "Subtotal"))
+                Next
+            End Sub)
+        Assert.True(valores.Count = 2, String.Join(" / ", mensagens))
+        Assert.Equal(30D, valores(2))
     End Sub
 
 End Class

@@ -53,6 +53,8 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [SetoresVenda] WHERE [Setor] LIKE 'TESTE REL2%'")
         Ambiente.Consulta("DELETE FROM [Area_Loja] WHERE [Desc_Area] LIKE 'TESTE REL2%'")
+        Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] = 99325")
+        Ambiente.Consulta("DELETE FROM [loja_usuario] WHERE [Loja] = 99325")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -500,25 +502,20 @@ Public Class Relatorios2Tests
         Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Produto Composto], [Processado], [Preço Venda]) VALUES (993225, 1, 'TESTE REL2 MOLHO', 1, 1, 9)")
         Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Nome Loja]) VALUES (99325, 'TESTE REL2 LOJA')")
         Ambiente.Consulta("INSERT INTO [loja_usuario] ([usuario], [Loja]) VALUES (" & Configuracoes.Config.ConfigUsuarioCodigo & ", 99325)")
-        Try
-            Dim mensagens = AbreRelatorio(Of FRM_RelatorioComposicoes)("25",
-                Sub(t)
-                    Dim lojas = CType(Tela.Membro(t, "GridView5"), GridView)
-                    Dim loja = Function(codigo As Integer) Enumerable.Range(0, lojas.DataRowCount).Single(Function(i) CInt(lojas.GetRowCellValue(i, "Código Loja")) = codigo)
-                    lojas.SetRowCellValue(loja(1), "Marcar", True)
-                    CType(Tela.Membro(t, "btFiltrar"), Control).GetType().GetMethod("PerformClick").Invoke(Tela.Membro(t, "btFiltrar"), Nothing)
-                    Application.DoEvents()
-                    CType(Tela.Membro(t, "GridView1"), GridView).FocusedRowHandle = Linhas(t, "GridView1", "Nome Produto", "TESTE REL2 MOLHO").Single()
-                    lojas.SetRowCellValue(loja(99325), "Marcar", True)
-                    t.GetType().GetMethod("GridView1_Click", Tela.Flags).Invoke(t, {Nothing, EventArgs.Empty})
-                    Application.DoEvents()
-                    Assert.Equal(2, lojas.DataRowCount)
-                End Sub)
-            Assert.Equal({"É permitido apenas uma loja por vez."}, mensagens)
-        Finally
-            Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] = 99325")
-            Ambiente.Consulta("DELETE FROM [loja_usuario] WHERE [Loja] = 99325")
-        End Try
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioComposicoes)("25",
+            Sub(t)
+                Dim lojas = CType(Tela.Membro(t, "GridView5"), GridView)
+                Dim loja = Function(codigo As Integer) Enumerable.Range(0, lojas.DataRowCount).Single(Function(i) CInt(lojas.GetRowCellValue(i, "Código Loja")) = codigo)
+                lojas.SetRowCellValue(loja(1), "Marcar", True)
+                CType(Tela.Membro(t, "btFiltrar"), Control).GetType().GetMethod("PerformClick").Invoke(Tela.Membro(t, "btFiltrar"), Nothing)
+                Application.DoEvents()
+                CType(Tela.Membro(t, "GridView1"), GridView).FocusedRowHandle = Linhas(t, "GridView1", "Nome Produto", "TESTE REL2 MOLHO").Single()
+                lojas.SetRowCellValue(loja(99325), "Marcar", True)
+                t.GetType().GetMethod("GridView1_Click", Tela.Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                Application.DoEvents()
+                Assert.Equal(2, lojas.DataRowCount)
+            End Sub)
+        Assert.Equal({"É permitido apenas uma loja por vez."}, mensagens)
     End Sub
 
     ' Report 41, Listagem de Inventário: a stock count of the period with what was counted,

@@ -44,6 +44,8 @@ Public Class Relatorios3Tests
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Código Cliente] BETWEEN 993364 AND 993366")
         Ambiente.Consulta("DELETE FROM [Movimentação Cofre] WHERE [Numero Controle] = 9368")
         Ambiente.Consulta("DELETE FROM [IntegracaoPedidosOnline] WHERE [NomeIntegracao] LIKE 'TESTE REL3%'")
+        Ambiente.Consulta("DELETE FROM [loja_usuario] WHERE [Loja] = 99326")
+        Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] = 99326")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -104,21 +106,16 @@ Public Class Relatorios3Tests
         Ambiente.Consulta("INSERT INTO [loja_usuario] ([usuario], [Loja]) VALUES (1, 99326)")
         Licenca_Multilojas = True
         Licenca_Multilojas_QTDE = 10
-        Try
-            Dim mensagens = AbreRelatorio(Of FRM_RelatorioObservacoes)("26",
-                Sub(t)
-                    Dim lojas = CType(Tela.Membro(t, "GridView5"), GridView)
-                    For i = 0 To lojas.DataRowCount - 1
-                        lojas.SetRowCellValue(i, "Marcar", True)
-                    Next
-                    Filtra(t, CDate(Dia), CDate(Dia))
-                    Assert.Equal(2, lojas.DataRowCount)
-                End Sub)
-            Assert.Equal({"É permitido apenas uma loja por vez."}, mensagens)
-        Finally
-            Ambiente.Consulta("DELETE FROM [loja_usuario] WHERE [Loja] = 99326")
-            Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] = 99326")
-        End Try
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioObservacoes)("26",
+            Sub(t)
+                Dim lojas = CType(Tela.Membro(t, "GridView5"), GridView)
+                For i = 0 To lojas.DataRowCount - 1
+                    lojas.SetRowCellValue(i, "Marcar", True)
+                Next
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Assert.Equal(2, lojas.DataRowCount)
+            End Sub)
+        Assert.Equal({"É permitido apenas uma loja por vez."}, mensagens)
     End Sub
 
     ' Report 47, Estoque Auxiliar de Produtos: a product's main stock, and its total with

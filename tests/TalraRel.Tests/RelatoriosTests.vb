@@ -50,6 +50,7 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Inventario] WHERE [Nome Produto] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Contas a Pagar] WHERE [Plano de Contas] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [pedido_item] WHERE [ID_PEDIDO] BETWEEN 993280 AND 993282")
+        Ambiente.Consulta("DELETE FROM [Pesquisa Telemarketing] WHERE [Comentário] = 'TESTE I32 PESQUISA'")
     End Sub
 
     ''' <summary>Opens report <paramref name="numero"/> from the list, as its row's Seleciona does, and drives it.</summary>
@@ -527,28 +528,23 @@ Public Class RelatoriosTests
     ' opens it): its score, saved after Cancela Tudo, is still the customer's
     <Fact>
     Public Sub MalaDiretaPesquisaDepoisDeCancelaTudo()
-        Ambiente.Consulta("DELETE FROM [Pesquisa Telemarketing] WHERE [Comentário] = 'TESTE I32 PESQUISA'")
-        Try
-            Dim mensagens = Tela.Abre(Of FRM_PesquisaMarketing)(
-                Sub()
-                    Dim pesquisa As New FRM_PesquisaMarketing
-                    CType(Tela.Membro(pesquisa, "txtCodigoCliente"), Control).Text = "993248"
-                    CType(Tela.Membro(pesquisa, "txtNomeCliente"), Control).Text = "TESTE I32 MARIA"
-                    pesquisa.ShowDialog()
-                End Sub,
-                Sub(t)
-                    Tela.Clica(t, "btnMenuCancelaTudo")
-                    CType(Tela.Membro(t, "txtNota"), Control).Text = "8"
-                    CType(Tela.Membro(t, "txtComentario"), Control).Text = "TESTE I32 PESQUISA"
-                    Tela.Clica(t, "btnMenuContinuar")
-                End Sub)
-            Dim salvas = Ambiente.Consulta("SELECT [Código Cliente], [Nota] FROM [Pesquisa Telemarketing] WHERE [Comentário] = 'TESTE I32 PESQUISA'")
-            Assert.True(salvas.Rows.Count = 1, String.Join(" / ", mensagens))
-            Assert.Equal(993248, CInt(salvas.Rows(0)(0)))
-            Assert.Equal(8D, CDec(salvas.Rows(0)(1)))
-        Finally
-            Ambiente.Consulta("DELETE FROM [Pesquisa Telemarketing] WHERE [Comentário] = 'TESTE I32 PESQUISA'")
-        End Try
+        Dim mensagens = Tela.Abre(Of FRM_PesquisaMarketing)(
+            Sub()
+                Dim pesquisa As New FRM_PesquisaMarketing
+                CType(Tela.Membro(pesquisa, "txtCodigoCliente"), Control).Text = "993248"
+                CType(Tela.Membro(pesquisa, "txtNomeCliente"), Control).Text = "TESTE I32 MARIA"
+                pesquisa.ShowDialog()
+            End Sub,
+            Sub(t)
+                Tela.Clica(t, "btnMenuCancelaTudo")
+                CType(Tela.Membro(t, "txtNota"), Control).Text = "8"
+                CType(Tela.Membro(t, "txtComentario"), Control).Text = "TESTE I32 PESQUISA"
+                Tela.Clica(t, "btnMenuContinuar")
+            End Sub)
+        Dim salvas = Ambiente.Consulta("SELECT [Código Cliente], [Nota] FROM [Pesquisa Telemarketing] WHERE [Comentário] = 'TESTE I32 PESQUISA'")
+        Assert.True(salvas.Rows.Count = 1, String.Join(" / ", mensagens))
+        Assert.Equal(993248, CInt(salvas.Rows(0)(0)))
+        Assert.Equal(8D, CDec(salvas.Rows(0)(1)))
     End Sub
 
     ''' <summary>A product of the stock and its deliveries (day, quantity, bonus, value) by a supplier of the tests.</summary>
