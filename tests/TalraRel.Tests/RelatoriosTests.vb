@@ -1034,7 +1034,8 @@ Public Class RelatoriosTests
     End Sub
 
     ' Report 3, Faturamento: by day and till, the takings of each payment type in its own
-    ' column, cash less its drops, and the total without courtesies
+    ' column, cash less its drops, and the total without courtesies; filtered twice with the
+    ' totalizer on, each column is summed once in the group rows
     <Fact>
     Public Sub Relatorio3FaturamentoPorTipoDePagamento()
         For Each recebimento In {"'DINHEIRO', 100", "'SANGRIA DINHEIRO', 10", "'CORTESIA', 20", "'CARTAO', 40"}
@@ -1045,26 +1046,15 @@ Public Class RelatoriosTests
                 CType(Tela.Membro(t, "ChkCaixa"), DevExpress.XtraEditors.CheckEdit).Checked = True
                 CType(Tela.Membro(t, "chkSangria"), DevExpress.XtraEditors.CheckEdit).Checked = True
                 CType(Tela.Membro(t, "ChkCortesias"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "chkTotalizador"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
                 Filtra(t, CDate(Dia), CDate(Dia))
                 Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
                 Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CInt(vista.GetRowCellValue(i, "Caixa")) = 9332)
                 Assert.Equal(90D, CDec(vista.GetRowCellValue(linha, "DINHEIRO")))
                 Assert.Equal(40D, CDec(vista.GetRowCellValue(linha, "CARTAO")))
                 Assert.Equal(130D, CDec(vista.GetRowCellValue(linha, "Total")))
-            End Sub)
-        Assert.Empty(mensagens)
-    End Sub
-
-    ' Report 3 filtered twice with the totalizer on: each column is summed once in the group rows
-    <Fact>
-    Public Sub Relatorio3TotalizadorFiltradoDuasVezes()
-        Ambiente.Consulta("INSERT INTO [Recebimentos] ([Loja], [Data Caixa], [Nº Caixa], [Tipo Pagamento], [Valor Total]) VALUES (1, '" & Dia & "', 9332, 'DINHEIRO', 100)")
-        Dim mensagens = AbreRelatorio(Of FRM_RelatorioFaturamento)("3",
-            Sub(t)
-                CType(Tela.Membro(t, "chkTotalizador"), DevExpress.XtraEditors.CheckEdit).Checked = True
-                Filtra(t, CDate(Dia), CDate(Dia))
-                Filtra(t, CDate(Dia), CDate(Dia))
-                Dim campos = CType(Tela.Membro(t, "GridView2"), GridView).GroupSummary.Select(Function(s) s.FieldName).ToList()
+                Dim campos = vista.GroupSummary.Select(Function(s) s.FieldName).ToList()
                 Assert.Contains("DINHEIRO", campos)
                 Assert.Equal(campos.Distinct().Count(), campos.Count)
             End Sub)
