@@ -278,11 +278,9 @@ Public Class FRM_Cadastro_Modelo_Loja
             Sql &= "," & Formata_Texto_Dados(Config.ConfigUsuarioNome)
 
             Dim dt2 As DataTable = FuncoesDados.ComCLS.CarregaDropGrid(Config.ConexaoDados, "Execute Modelo_Loja_Seleciona_NOME " & Formata_Texto_Dados(txtNome.Text), "", False)
-            ' One match is tolerated here only when it is this record's own stored name; any other
-            ' match blocks the update.
-            Dim dsAtual As DataSet = Nothing
-            If dt2 IsNot Nothing AndAlso dt2.Rows.Count = 1 Then dsAtual = FuncoesDados.ComCLS.RetornaDataSet(Config.ConexaoDados, "Execute Modelo_Loja_Seleciona_Registro " & Formata_Texto_Dados(Me.txtCodigo.Text), Config.TemWEB, True)
-            If dt2 IsNot Nothing AndAlso (dt2.Rows.Count > 1 OrElse (dt2.Rows.Count = 1 AndAlso (dsAtual Is Nothing OrElse dsAtual.Tables(0).Rows.Count = 0 OrElse Not String.Equals(Trim(Convert.ToString(dsAtual.Tables(0).Rows(0)("MODELOLOJA"))), Trim(txtNome.Text), StringComparison.OrdinalIgnoreCase)))) Then
+            ' One match is tolerated here only when it is this record itself; any other match
+            ' blocks the update.
+            If dt2 IsNot Nothing AndAlso (dt2.Rows.Count > 1 OrElse (dt2.Rows.Count = 1 AndAlso Convert.ToString(dt2.Rows(0)("ID_MODELOLOJA")) <> txtCodigo.Text)) Then
                 MsgBox("Já existe um modelo de loja cadastrado com esse nome!", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtNome, False)
                 Exit Function
