@@ -123,7 +123,7 @@ Partial Public Class FRM_Etiqueta_Codigo_Barras
             Try
 
                 If txtCodigoInicial.Text = "" Then
-                    MsgBox("Código inicial em branco!", MsgBoxStyle.Exclamation, paf_nome)
+                    MontaMsgBox("Código inicial em branco!", 2, paf_nome)
                     txtCodigoInicial.Focus()
                     ' Exit Try leaves the inner block with the result still False. The Finally
                     ' below still runs, so menus are re-enabled even though they were never
@@ -132,26 +132,26 @@ Partial Public Class FRM_Etiqueta_Codigo_Barras
                 End If
 
                 If CDblMister(txtCodigoInicial.Text) = 0 Then
-                    MsgBox("Código inicial inválido!", MsgBoxStyle.Exclamation, paf_nome)
+                    MontaMsgBox("Código inicial inválido!", 2, paf_nome)
                     txtCodigoInicial.Focus()
                     Exit Try
                 End If
 
                 If txtCodigoFinal.Text = "" Then
-                    MsgBox("Código final em branco!", MsgBoxStyle.Exclamation, paf_nome)
+                    MontaMsgBox("Código final em branco!", 2, paf_nome)
                     txtCodigoFinal.Focus()
                     Exit Try
                 End If
 
                 If CDblMister(txtCodigoFinal.Text) = 0 Then
-                    MsgBox("Código final inválido!", MsgBoxStyle.Exclamation, paf_nome)
+                    MontaMsgBox("Código final inválido!", 2, paf_nome)
                     txtCodigoFinal.Focus()
                     Exit Try
                 End If
 
                 ' Compared as numbers, not text, so a range of 9 to 10 passes.
                 If CDblMister(txtCodigoFinal.Text) < CDblMister(txtCodigoInicial.Text) Then
-                    MsgBox("Código final não pode ser menor que código inicial!", MsgBoxStyle.Exclamation, paf_nome)
+                    MontaMsgBox("Código final não pode ser menor que código inicial!", 2, paf_nome)
                     txtCodigoFinal.Focus()
                     Exit Try
                 End If
