@@ -509,8 +509,6 @@ Public Class FRM_Exporta_Cadastro_Clientes
 
         Catch ex As Exception
             MsgBox(ex.Message)
-        Finally
-            PbAguarde.Visible = True
         End Try
 
     End Function

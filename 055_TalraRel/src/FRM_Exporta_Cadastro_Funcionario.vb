@@ -584,8 +584,6 @@ Public Class FRM_Exporta_Cadastro_Funcionario
             CopiaWS = True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OKOnly, Nothing)
-        Finally
-            PbAguarde.Visible = True
         End Try
     End Function
 
