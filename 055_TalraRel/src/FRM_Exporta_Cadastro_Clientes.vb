@@ -584,20 +584,14 @@ Public Class FRM_Exporta_Cadastro_Clientes
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Nome Tipo Funcionário", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Código Cliente", False, ""), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "Numero Cracha", False, ""), _
-                TextoParaInteiro(C_dsNullCampo(ds.Tables(0).Rows(n), "IBGE Municipio", False, "")), _
+                CInt(CDblMister(C_dsNullCampo(ds.Tables(0).Rows(n), "IBGE Municipio", False, ""))), _
                 C_dsNullCampo(ds.Tables(0).Rows(n), "IBGE UF", False, ""), _
-                TextoParaInteiro(C_dsNullCampo(ds.Tables(0).Rows(n), "Numero", False, "")), _
-                TextoParaInteiro(C_dsNullCampo(ds.Tables(0).Rows(n), "Complemento", False, "")))
+                CInt(CDblMister(C_dsNullCampo(ds.Tables(0).Rows(n), "Numero", False, ""))), _
+                CInt(CDblMister(C_dsNullCampo(ds.Tables(0).Rows(n), "Complemento", False, ""))))
             Next
             CopiaClientesWS = True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-    End Function
-
-    Private Function TextoParaInteiro(ByVal Valor As Object) As Integer
-        Dim Texto As String = CStr(Valor)
-        If String.IsNullOrEmpty(Texto) Then Return 0
-        Return CInt(Texto)
     End Function
 End Class

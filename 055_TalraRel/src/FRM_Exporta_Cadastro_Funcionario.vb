@@ -634,8 +634,8 @@ Public Class FRM_Exporta_Cadastro_Funcionario
                                             CBoolMister(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Perfil", False, "")),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Membro de Perfil", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Repique", False, ""),
-                                            TextoParaInteiro(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "IBGE Cidade", False, "")),
-                                            TextoParaInteiro(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "IBGE Estado", False, "")),
+                                            CInt(CDblMister(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "IBGE Cidade", False, ""))),
+                                            CInt(CDblMister(C_dsNullCampo(ds.Tables(0).Rows(IFCount), "IBGE Estado", False, ""))),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Numero", False, ""),
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Complemento", False, "")
                                              )
@@ -645,12 +645,6 @@ Public Class FRM_Exporta_Cadastro_Funcionario
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OKOnly, Nothing)
         End Try
-    End Function
-
-    Private Function TextoParaInteiro(ByVal Valor As Object) As Integer
-        Dim Texto As String = CStr(Valor)
-        If String.IsNullOrEmpty(Texto) Then Return 0
-        Return CInt(Texto)
     End Function
 
     Private Function CopiaFuncionariosAcessosWS(ByVal Loja As String) As Boolean
