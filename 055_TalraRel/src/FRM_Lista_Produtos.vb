@@ -94,6 +94,10 @@ Public Class FRM_Lista_Produtos
                 SelecaoBusca = "SELECT DISTINCT([Subgrupo]) FROM [Estoque] WHERE [Loja] = " + ConfigLoja + " AND ([Produto Composto] = 0 OR ([Produto Composto] = 1 AND Processado = 1)) ORDER BY [Subgrupo]"
             End If
 
+            ' Fractional menu mode lists only the subgroups that have fractional sales.
+            If TipoBusca = "Cardápio Fracionados" Then
+                SelecaoBusca = "SELECT DISTINCT([Subgrupo]) FROM [Estoque] WHERE [Loja] = " & Formata_Numerico_Dados(ConfigLoja) & " AND [Não Exibir no Cardápio] = 0 AND [Permitir Venda Fracionada] = 1 ORDER BY [Subgrupo]"
+            End If
 
             If Carrega_Grade(SelecaoBusca) = False Then
                 PageLoad = False
@@ -106,13 +110,6 @@ Public Class FRM_Lista_Produtos
             Call TrocaTextoBusca()
             Select Case TipoBusca
                 Case "Cardápio Fracionados"
-                    ' The subgroup grid loaded above is loaded again with only the subgroups
-                    ' that have fractional sales.
-                    SelecaoBusca = "SELECT DISTINCT([Subgrupo]) FROM [Estoque] WHERE [Loja] = " & Formata_Numerico_Dados(ConfigLoja) & " AND [Não Exibir no Cardápio] = 0 AND [Permitir Venda Fracionada] = 1 ORDER BY [Subgrupo]"
-                    If Carrega_Grade(SelecaoBusca) = False Then
-                        PageLoad = False
-                        Exit Function
-                    End If
                     ColCodigo.OptionsFilter.AllowFilter = False
                     ColProduto.OptionsFilter.AllowFilter = False
                     ColPrecoCompra.OptionsFilter.AllowFilter = False
