@@ -374,18 +374,18 @@ Partial Public Class FRM_Cadastro_Observacao_Pedido
             Cmd = Cmd & Formata_Numerico_Dados(UsarCLS.ConfigLoja)
             Cmd = Cmd & "," & Formata_Texto_Dados("")
             Using TabelaRetorno As New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
-            Dim ComandoRetorno As New SqlClient.SqlCommand(Cmd, TabelaRetorno)
-            TabelaRetorno.Open()
-            Dim inf As SqlClient.SqlDataReader
-            inf = ComandoRetorno.ExecuteReader()
-            Do While inf.Read()
-                If IncluirSubgrupo(inf("Subgrupo"), False) = False Then
-                    IncluirTodosSubgrupos = False
-                    Exit Function
-                End If
-            Loop
-            inf.Close()
-            TabelaRetorno.Close()
+                Dim ComandoRetorno As New SqlClient.SqlCommand(Cmd, TabelaRetorno)
+                TabelaRetorno.Open()
+                Dim inf As SqlClient.SqlDataReader
+                inf = ComandoRetorno.ExecuteReader()
+                Do While inf.Read()
+                    If IncluirSubgrupo(inf("Subgrupo"), False) = False Then
+                        IncluirTodosSubgrupos = False
+                        Exit Function
+                    End If
+                Loop
+                inf.Close()
+                TabelaRetorno.Close()
             End Using
             If ModoCarregamentoGrade2() = False Then
                 IncluirTodosSubgrupos = False

@@ -416,107 +416,107 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Cursor = Cursors.WaitCursor
 
             Using CONNECTION_STRING As New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
-            ' Only products shown on the menu, with a non-empty setor, for the current store are
-            ' exported, in product code order. The store goes in as a parameter.
-            Dim DB_COMMAND As New SqlClient.SqlCommand("Select * from Estoque Where [Não Exibir no Cardápio]=0 and setor<>'' and loja=@loja order by [código produto]", CONNECTION_STRING)
-            DB_COMMAND.Parameters.AddWithValue("@loja", UsarCLS.ConfigLoja)
-            Dim DB_READER As SqlClient.SqlDataReader
-            CONNECTION_STRING.Open()
-            DB_READER = DB_COMMAND.ExecuteReader
-            Dim _comeco As String = ""
-            Dim _CodigoALT As String = ""
-            Dim _nome As String = ""
+                ' Only products shown on the menu, with a non-empty setor, for the current store are
+                ' exported, in product code order. The store goes in as a parameter.
+                Dim DB_COMMAND As New SqlClient.SqlCommand("Select * from Estoque Where [Não Exibir no Cardápio]=0 and setor<>'' and loja=@loja order by [código produto]", CONNECTION_STRING)
+                DB_COMMAND.Parameters.AddWithValue("@loja", UsarCLS.ConfigLoja)
+                Dim DB_READER As SqlClient.SqlDataReader
+                CONNECTION_STRING.Open()
+                DB_READER = DB_COMMAND.ExecuteReader
+                Dim _comeco As String = ""
+                Dim _CodigoALT As String = ""
+                Dim _nome As String = ""
 
-            Dim _CodigoProd As String = ""
+                Dim _CodigoProd As String = ""
 
-            Dim _validade1 As String = ""
-            Dim _validade2 As String = ""
+                Dim _validade1 As String = ""
+                Dim _validade2 As String = ""
 
-            Dim _Balanca2 As String
+                Dim _Balanca2 As String
 
-            Dim _fiscal As String = ""
+                Dim _fiscal As String = ""
 
-            Dim _setor As String = ""
+                Dim _setor As String = ""
 
-            Dim _preco As String = ""
+                Dim _preco As String = ""
 
-            While (DB_READER.Read())
-                If Not IsDBNull(DB_READER("Código Produto")) Then
-                    _nome = UsarCLS.Formata_Texto_Fixo("", 25, 1)
-                    _fiscal = UsarCLS.Formata_Texto_Fixo("", 50, 1)
-                    _validade1 = UsarCLS.Formata_Numero_Fixo("0", 3, 0)
-                    _preco = CDbl(0).ToString("0000.00")
-                    If Not IsDBNull(DB_READER("Nome Produto")) Then
-                        ' Mid caps the name at 25 characters before it is padded to a fixed width,
-                        ' so longer names are cut.
-                        _nome = UsarCLS.Formata_Texto_Fixo(Mid(CStr(DB_READER("Nome Produto")), 1, 25), 25, 1)
-                    End If
-                    If Not IsDBNull(DB_READER("Setor")) Then
-                        _setor = UsarCLS.Formata_Texto_Fixo(Mid(CStr(DB_READER("Setor")), 1, 25), 25, 1)
-                    End If
-                    If Not IsDBNull(DB_READER("Código Referência")) Then
-                        _fiscal = UsarCLS.Formata_Texto_Fixo(Mid(CStr(DB_READER("Código Referência")), 1, 50), 50, 1)
-                    End If
-                    If Not IsDBNull(DB_READER("Validade2")) Then
-                        _validade2 = UsarCLS.Formata_Texto_Fixo(Mid(CStr(DB_READER("Validade2")), 1, 5), 5, 1)
-                    End If
-
-                    If Not IsDBNull(DB_READER("Unidade")) Then
-                        ' Units starting with U or P, any unit other than exactly "KG", and a null
-                        ' unit all give flag "1". Only "KG" gives "0".
-                        If Mid(CStr(DB_READER("Unidade")), 1, 1) = "U" Or Mid(CStr(DB_READER("Unidade")), 1, 1) = "P" Then
-                            _Balanca2 = "1"
-                        Else
-                            If DB_READER("Unidade") = "KG" Then
-                                _Balanca2 = "0"
-                            Else
-                                _Balanca2 = "1"
-                            End If
-
-                        End If
-                    Else
-                        _Balanca2 = "1"
-                    End If
-
-                    If Not IsDBNull(DB_READER("Validade1")) Then
-                        _validade1 = UsarCLS.Formata_Numero_Fixo(CStr(DB_READER("Validade1")), 3, 0)
-                    End If
+                While (DB_READER.Read())
                     If Not IsDBNull(DB_READER("Código Produto")) Then
-                        _CodigoProd = UsarCLS.Formata_Numero_Fixo(CStr(DB_READER("Código Produto")), 6, 0)
+                        _nome = UsarCLS.Formata_Texto_Fixo("", 25, 1)
+                        _fiscal = UsarCLS.Formata_Texto_Fixo("", 50, 1)
+                        _validade1 = UsarCLS.Formata_Numero_Fixo("0", 3, 0)
+                        _preco = CDbl(0).ToString("0000.00")
+                        If Not IsDBNull(DB_READER("Nome Produto")) Then
+                            ' Mid caps the name at 25 characters before it is padded to a fixed width,
+                            ' so longer names are cut.
+                            _nome = UsarCLS.Formata_Texto_Fixo(Mid(CStr(DB_READER("Nome Produto")), 1, 25), 25, 1)
+                        End If
+                        If Not IsDBNull(DB_READER("Setor")) Then
+                            _setor = UsarCLS.Formata_Texto_Fixo(Mid(CStr(DB_READER("Setor")), 1, 25), 25, 1)
+                        End If
+                        If Not IsDBNull(DB_READER("Código Referência")) Then
+                            _fiscal = UsarCLS.Formata_Texto_Fixo(Mid(CStr(DB_READER("Código Referência")), 1, 50), 50, 1)
+                        End If
+                        If Not IsDBNull(DB_READER("Validade2")) Then
+                            _validade2 = UsarCLS.Formata_Texto_Fixo(Mid(CStr(DB_READER("Validade2")), 1, 5), 5, 1)
+                        End If
+
+                        If Not IsDBNull(DB_READER("Unidade")) Then
+                            ' Units starting with U or P, any unit other than exactly "KG", and a null
+                            ' unit all give flag "1". Only "KG" gives "0".
+                            If Mid(CStr(DB_READER("Unidade")), 1, 1) = "U" Or Mid(CStr(DB_READER("Unidade")), 1, 1) = "P" Then
+                                _Balanca2 = "1"
+                            Else
+                                If DB_READER("Unidade") = "KG" Then
+                                    _Balanca2 = "0"
+                                Else
+                                    _Balanca2 = "1"
+                                End If
+
+                            End If
+                        Else
+                            _Balanca2 = "1"
+                        End If
+
+                        If Not IsDBNull(DB_READER("Validade1")) Then
+                            _validade1 = UsarCLS.Formata_Numero_Fixo(CStr(DB_READER("Validade1")), 3, 0)
+                        End If
+                        If Not IsDBNull(DB_READER("Código Produto")) Then
+                            _CodigoProd = UsarCLS.Formata_Numero_Fixo(CStr(DB_READER("Código Produto")), 6, 0)
+                        End If
+
+                        If Not IsDBNull(DB_READER("Preço Venda")) Then
+                            ' ToString uses the current culture's decimal separator, and the comma is
+                            ' stripped when the line is built. Under a comma culture 12.5 becomes
+                            ' "0012,50" and then "001250". A price of 10000 or more yields five
+                            ' integer digits and a longer line.
+                            _preco = CDbl(DB_READER("Preço Venda")).ToString("0000.00")
+                        End If
+                        Dim value As Long = CLng(c_double(CStr(DB_READER("Código Produto"))))
+
+                        ' Only codes whose numeric value has at most six digits are exported, so
+                        ' 1234567 is left out. This matches the 6-digit code field.
+                        If Len(CStr(value).Trim) <= 6 Then
+                            ' Each line holds "0102", the one-character unit flag, the 6-digit code,
+                            ' the price digits, the 3-digit Validade1, the 25-character name, 25
+                            ' spaces, the 50-character reference, 200 spaces and the line break.
+                            _comeco = _comeco & "0102" & _Balanca2 & "" & _CodigoProd & Replace(_preco, ",", "") & "" & _validade1 & "" & _nome & Space(25) & "" & _fiscal & Space(50) & "" & Space(50) & "" & Space(50) & "" & Space(50) & "" & UsarCLS.PulaLinhaImpressao
+                        End If
+
+
+
                     End If
+                End While
+                CONNECTION_STRING.Close()
 
-                    If Not IsDBNull(DB_READER("Preço Venda")) Then
-                        ' ToString uses the current culture's decimal separator, and the comma is
-                        ' stripped when the line is built. Under a comma culture 12.5 becomes
-                        ' "0012,50" and then "001250". A price of 10000 or more yields five
-                        ' integer digits and a longer line.
-                        _preco = CDbl(DB_READER("Preço Venda")).ToString("0000.00")
-                    End If
-                    Dim value As Long = CLng(c_double(CStr(DB_READER("Código Produto"))))
-
-                    ' Only codes whose numeric value has at most six digits are exported, so
-                    ' 1234567 is left out. This matches the 6-digit code field.
-                    If Len(CStr(value).Trim) <= 6 Then
-                        ' Each line holds "0102", the one-character unit flag, the 6-digit code,
-                        ' the price digits, the 3-digit Validade1, the 25-character name, 25
-                        ' spaces, the 50-character reference, 200 spaces and the line break.
-                        _comeco = _comeco & "0102" & _Balanca2 & "" & _CodigoProd & Replace(_preco, ",", "") & "" & _validade1 & "" & _nome & Space(25) & "" & _fiscal & Space(50) & "" & Space(50) & "" & Space(50) & "" & Space(50) & "" & UsarCLS.PulaLinhaImpressao
-                    End If
-
-
-
+                Cursor = Cursors.Default
+                ' The whole file is built in memory and written once at a fixed path. Nothing is
+                ' written if the query or loop throws first.
+                If Not UsarCLS.Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\TXITENS.TXT", _comeco) Then
+                    MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\TXITENS.TXT", 16, UsarCLS.paf_nome)
+                Else
+                    MsgBox("Arquivo C:\MS\MISTERCHEFNET\TXITENS.TXT gravado com sucesso.", 64, UsarCLS.paf_nome)
                 End If
-            End While
-            CONNECTION_STRING.Close()
-
-            Cursor = Cursors.Default
-            ' The whole file is built in memory and written once at a fixed path. Nothing is
-            ' written if the query or loop throws first.
-            If Not UsarCLS.Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\TXITENS.TXT", _comeco) Then
-                MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\TXITENS.TXT", 16, UsarCLS.paf_nome)
-            Else
-                MsgBox("Arquivo C:\MS\MISTERCHEFNET\TXITENS.TXT gravado com sucesso.", 64, UsarCLS.paf_nome)
-            End If
             End Using
         Catch ex As Exception
             MsgBox(ex.Message)

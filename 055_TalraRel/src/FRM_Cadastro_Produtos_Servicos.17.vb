@@ -22,115 +22,115 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             Cursor = Cursors.WaitCursor
 
             Using ConexaoSQL As New SqlConnection(FuncoesDados.UsarCLS.ConexaoDados)
-            ' Only products shown on the menu, with a non-empty sector and of the current store,
-            ' are exported, in code order.
-            Dim MyCommand As New SqlCommand("Select * from Estoque " & _
-                                            "Where [Não Exibir no Cardápio]=0 and " & _
-                                            "setor<>'' and loja=@loja " & _
-                                            "order by [código produto]", ConexaoSQL)
-            MyCommand.Parameters.Add(New SqlParameter("@loja", FuncoesDados.UsarCLS.ConfigLoja))
+                ' Only products shown on the menu, with a non-empty sector and of the current store,
+                ' are exported, in code order.
+                Dim MyCommand As New SqlCommand("Select * from Estoque " & _
+                                                "Where [Não Exibir no Cardápio]=0 and " & _
+                                                "setor<>'' and loja=@loja " & _
+                                                "order by [código produto]", ConexaoSQL)
+                MyCommand.Parameters.Add(New SqlParameter("@loja", FuncoesDados.UsarCLS.ConfigLoja))
 
-            ConexaoSQL.Open()
-            Dim MyReader As SqlClient.SqlDataReader
+                ConexaoSQL.Open()
+                Dim MyReader As SqlClient.SqlDataReader
 
-            Dim arquivo_dado As String = ""
-            Dim arquivo_dado_setores As String = ""
+                Dim arquivo_dado As String = ""
+                Dim arquivo_dado_setores As String = ""
 
-            ' These fields live outside the loop and are cleared at the start of each product, so
-            ' a NULL column leaves a blank or zero value.
-            Dim DadoProduto As String = ""
-            Dim DadoCodigo As String = ""
-            Dim DadoReferencia As String = ""
-            Dim DadoValidadeDesconto As String = ""
-            Dim DadoSetor As String = ""
-            Dim DadoUnidadeDefault As String
-            Dim DadoVariavel As String = ""
-            Dim DadoPreco As String = ""
+                ' These fields live outside the loop and are cleared at the start of each product, so
+                ' a NULL column leaves a blank or zero value.
+                Dim DadoProduto As String = ""
+                Dim DadoCodigo As String = ""
+                Dim DadoReferencia As String = ""
+                Dim DadoValidadeDesconto As String = ""
+                Dim DadoSetor As String = ""
+                Dim DadoUnidadeDefault As String
+                Dim DadoVariavel As String = ""
+                Dim DadoPreco As String = ""
 
-            MyReader = MyCommand.ExecuteReader()
+                MyReader = MyCommand.ExecuteReader()
 
-            While MyReader.Read
+                While MyReader.Read
 
-                ' Rows without a product code produce nothing, so the later check on that column
-                ' always passes.
-                If Not IsDBNull(MyReader("Código Produto")) Then
-                    'CADASTRO PRODUTOS
-                    DadoProduto = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 22, 1)
-                    DadoSetor = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 12, 1)
-                    DadoVariavel = FuncoesDados.UsarCLS.Formata_Numero_Fixo(0, 3, 0)
-                    DadoPreco = CDbl(0).ToString("00000.00")
-                    If Not IsDBNull(MyReader("Nome Produto")) Then
-                        DadoProduto = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Nome Produto"), 1, 22), 22, 1)
-                    End If
-                    If Not IsDBNull(MyReader("Setor")) Then
-                        DadoSetor = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Setor"), 1, 12), 12, 1)
-                    End If
-                    If Not IsDBNull(MyReader("Código Referência")) Then
-                        DadoReferencia = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Código Referência"), 1, 50), 50, 1)
-                    End If
-                    If Not IsDBNull(MyReader("Validade2")) Then
-                        DadoValidadeDesconto = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Validade2"), 1, 5), 5, 1)
-                    End If
-                    If Not IsDBNull(MyReader("Unidade")) Then
-                        ' Unit flag for the scale. Only "KG" maps to "P"; units starting with U or
-                        ' P, any other unit and NULL all map to "U".
-                        If Mid(MyReader("Unidade"), 1, 1) = "U" Or Mid(MyReader("Unidade"), 1, 1) = "P" Then
-                            DadoUnidadeDefault = "U"
-                        Else
-                            If MyReader("Unidade") = "KG" Then
-                                DadoUnidadeDefault = "P"
-                            Else
-                                DadoUnidadeDefault = "U"
-                            End If
-                        End If
-                    Else
-                        DadoUnidadeDefault = "U"
-                    End If
-                    If Not IsDBNull(MyReader("Validade1")) Then
-                        DadoVariavel = FuncoesDados.UsarCLS.Formata_Numero_Fixo(MyReader("Validade1"), 3, 0)
-                    End If
+                    ' Rows without a product code produce nothing, so the later check on that column
+                    ' always passes.
                     If Not IsDBNull(MyReader("Código Produto")) Then
-                        DadoCodigo = FuncoesDados.UsarCLS.Formata_Numero_Fixo(MyReader("Código Produto"), 6, 0)
-                    End If
-                    If Not IsDBNull(MyReader("Preço Venda")) Then
-                        ' The price uses the current culture and only a comma separator is
-                        ' stripped later. Under a comma culture 12.5 becomes "00012,50", then
-                        ' "0001250" in the record.
-                        DadoPreco = CDbl(MyReader("Preço Venda")).ToString("00000.00")
-                    End If
+                        'CADASTRO PRODUTOS
+                        DadoProduto = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 22, 1)
+                        DadoSetor = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 12, 1)
+                        DadoVariavel = FuncoesDados.UsarCLS.Formata_Numero_Fixo(0, 3, 0)
+                        DadoPreco = CDbl(0).ToString("00000.00")
+                        If Not IsDBNull(MyReader("Nome Produto")) Then
+                            DadoProduto = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Nome Produto"), 1, 22), 22, 1)
+                        End If
+                        If Not IsDBNull(MyReader("Setor")) Then
+                            DadoSetor = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Setor"), 1, 12), 12, 1)
+                        End If
+                        If Not IsDBNull(MyReader("Código Referência")) Then
+                            DadoReferencia = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Código Referência"), 1, 50), 50, 1)
+                        End If
+                        If Not IsDBNull(MyReader("Validade2")) Then
+                            DadoValidadeDesconto = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Validade2"), 1, 5), 5, 1)
+                        End If
+                        If Not IsDBNull(MyReader("Unidade")) Then
+                            ' Unit flag for the scale. Only "KG" maps to "P"; units starting with U or
+                            ' P, any other unit and NULL all map to "U".
+                            If Mid(MyReader("Unidade"), 1, 1) = "U" Or Mid(MyReader("Unidade"), 1, 1) = "P" Then
+                                DadoUnidadeDefault = "U"
+                            Else
+                                If MyReader("Unidade") = "KG" Then
+                                    DadoUnidadeDefault = "P"
+                                Else
+                                    DadoUnidadeDefault = "U"
+                                End If
+                            End If
+                        Else
+                            DadoUnidadeDefault = "U"
+                        End If
+                        If Not IsDBNull(MyReader("Validade1")) Then
+                            DadoVariavel = FuncoesDados.UsarCLS.Formata_Numero_Fixo(MyReader("Validade1"), 3, 0)
+                        End If
+                        If Not IsDBNull(MyReader("Código Produto")) Then
+                            DadoCodigo = FuncoesDados.UsarCLS.Formata_Numero_Fixo(MyReader("Código Produto"), 6, 0)
+                        End If
+                        If Not IsDBNull(MyReader("Preço Venda")) Then
+                            ' The price uses the current culture and only a comma separator is
+                            ' stripped later. Under a comma culture 12.5 becomes "00012,50", then
+                            ' "0001250" in the record.
+                            DadoPreco = CDbl(MyReader("Preço Venda")).ToString("00000.00")
+                        End If
 
-                    ' The digit count of the product code decides inclusion. Up to six digits fit
-                    ' the code field, so 123456 is written and 1234567 is left out of both files.
-                    Dim id_baleado As Long = Util.Numero.c_double(MyReader("Código Produto"))
-                    'CASO SEJA MENOR DO DEU ou igual grava a balança
-                    If Len(CStr(id_baleado).Trim) <= 6 Then
+                        ' The digit count of the product code decides inclusion. Up to six digits fit
+                        ' the code field, so 123456 is written and 1234567 is left out of both files.
+                        Dim id_baleado As Long = Util.Numero.c_double(MyReader("Código Produto"))
+                        'CASO SEJA MENOR DO DEU ou igual grava a balança
+                        If Len(CStr(id_baleado).Trim) <= 6 Then
 
-                        'CADASTRO PARA A BALANÇA
-                        arquivo_dado = arquivo_dado + DadoCodigo + DadoUnidadeDefault + DadoProduto + Replace(DadoPreco, ",", "") + DadoVariavel + FuncoesDados.UsarCLS.PulaLinhaImpressao
-                        ' Sector file line: 12-character sector, the same 6-digit code, then a
-                        ' constant "0000".
-                        arquivo_dado_setores = arquivo_dado_setores + DadoSetor + DadoCodigo + "0000" + FuncoesDados.UsarCLS.PulaLinhaImpressao
+                            'CADASTRO PARA A BALANÇA
+                            arquivo_dado = arquivo_dado + DadoCodigo + DadoUnidadeDefault + DadoProduto + Replace(DadoPreco, ",", "") + DadoVariavel + FuncoesDados.UsarCLS.PulaLinhaImpressao
+                            ' Sector file line: 12-character sector, the same 6-digit code, then a
+                            ' constant "0000".
+                            arquivo_dado_setores = arquivo_dado_setores + DadoSetor + DadoCodigo + "0000" + FuncoesDados.UsarCLS.PulaLinhaImpressao
+                        End If
                     End If
+                End While
+                ConexaoSQL.Close()
+
+                Cursor = Cursors.Default
+
+                ' Each file is written whole from the text built in memory. A failed write shows an
+                ' error, the run goes on, and success is reported only when both were written.
+                Dim gravado As Boolean = True
+                If FuncoesDados.UsarCLS.Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\CADTXT.txt", arquivo_dado) = False Then
+                    MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\CADTXT.txt", 16, FuncoesDados.UsarCLS.paf_nome)
+                    gravado = False
                 End If
-            End While
-            ConexaoSQL.Close()
-
-            Cursor = Cursors.Default
-
-            ' Each file is written whole from the text built in memory. A failed write shows an
-            ' error, the run goes on, and success is reported only when both were written.
-            Dim gravado As Boolean = True
-            If FuncoesDados.UsarCLS.Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\CADTXT.txt", arquivo_dado) = False Then
-                MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\CADTXT.txt", 16, FuncoesDados.UsarCLS.paf_nome)
-                gravado = False
-            End If
-            If FuncoesDados.UsarCLS.Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\SETORTXT.txt", arquivo_dado_setores) = False Then
-                MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\SETORTXT.txt", 16, FuncoesDados.UsarCLS.paf_nome)
-                gravado = False
-            End If
-            If gravado Then
-                MsgBox("Arquivos C:\MS\MISTERCHEFNET\CADTXT.TXT e C:\MS\MISTERCHEFNET\SETORES.TXT gravados com sucesso.", 64, FuncoesDados.UsarCLS.paf_nome)
-            End If
+                If FuncoesDados.UsarCLS.Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\SETORTXT.txt", arquivo_dado_setores) = False Then
+                    MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\SETORTXT.txt", 16, FuncoesDados.UsarCLS.paf_nome)
+                    gravado = False
+                End If
+                If gravado Then
+                    MsgBox("Arquivos C:\MS\MISTERCHEFNET\CADTXT.TXT e C:\MS\MISTERCHEFNET\SETORES.TXT gravados com sucesso.", 64, FuncoesDados.UsarCLS.paf_nome)
+                End If
             End Using
 
         Catch ex As Exception
@@ -171,120 +171,120 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
 
             Using ConexaoSQL As New SqlConnection(FuncoesDados.UsarCLS.ConexaoDados)
-            ' Same product filter as the other scale export.
-            Dim MyCommand As New SqlCommand("Select * from Estoque " & _
-                                            "Where [Não Exibir no Cardápio]=0 and " & _
-                                            "setor<>'' and loja=@loja " & _
-                                            "order by [código produto]", ConexaoSQL)
-            MyCommand.Parameters.Add(New SqlParameter("@loja", FuncoesDados.UsarCLS.ConfigLoja))
+                ' Same product filter as the other scale export.
+                Dim MyCommand As New SqlCommand("Select * from Estoque " & _
+                                                "Where [Não Exibir no Cardápio]=0 and " & _
+                                                "setor<>'' and loja=@loja " & _
+                                                "order by [código produto]", ConexaoSQL)
+                MyCommand.Parameters.Add(New SqlParameter("@loja", FuncoesDados.UsarCLS.ConfigLoja))
 
-            ConexaoSQL.Open()
-            Dim MyReader As SqlClient.SqlDataReader
+                ConexaoSQL.Open()
+                Dim MyReader As SqlClient.SqlDataReader
 
-            Dim arquivo_dado As String = ""
-            ' As in the other export, these fields are cleared at the start of each product, so a
-            ' NULL column leaves a blank or zero value.
-            Dim Codigo As String = ""
-            Dim Descricao As String = ""
-            Dim DadoReferencia As String = ""
-            Dim DadoStringPreco As String = ""
-            Dim DadoValidadeDesconto As String = ""
-            Dim DadoSetor As String = ""
-            Dim DadoUnidadeDefault As String = ""
-            Dim DadoVariavel As String = ""
-            Dim DadoPreco As String = ""
-            Dim DadoReceita As String = ""
-
-
-            MyReader = MyCommand.ExecuteReader()
-
-            While MyReader.Read
-
-                If Not IsDBNull(MyReader("Código Produto")) Then
-                    'CADASTRO PRODUTOS
-                    Descricao = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 20, 1)
-                    DadoSetor = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 25, 1)
-                    DadoValidadeDesconto = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 5, 1)
-                    DadoReceita = FuncoesDados.UsarCLS.Formata_Numero_Fixo(0, 2, 0)
-                    DadoVariavel = FuncoesDados.UsarCLS.Formata_Numero_Fixo(0, 3, 0)
-                    DadoPreco = CDbl(0).ToString("000000.00")
-                    If Not IsDBNull(MyReader("Nome Produto")) Then
-                        Descricao = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Nome Produto"), 1, 20), 20, 1)
-                    End If
-                    If Not IsDBNull(MyReader("Setor")) Then
-                        DadoSetor = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Setor"), 1, 25), 25, 1)
-                    End If
-                    If Not IsDBNull(MyReader("Código Referência")) Then
-                        DadoReferencia = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Código Referência"), 1, 50), 50, 1)
-                    End If
-                    If Not IsDBNull(MyReader("Validade2")) Then
-                        DadoValidadeDesconto = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Validade2"), 1, 5), 5, 1)
-                    End If
-
-                    If Not IsDBNull(MyReader("Unidade")) Then
-                        ' Same split with codes: "KG" maps to "1", and everything else, NULL
-                        ' included, maps to "6".
-                        If Mid(MyReader("Unidade"), 1, 1) = "U" Or Mid(MyReader("Unidade"), 1, 1) = "P" Then
-                            DadoUnidadeDefault = "6"
-                        Else
-                            If MyReader("Unidade") = "KG" Then
-                                DadoUnidadeDefault = "1"
-                            Else
-                                DadoUnidadeDefault = "6"
-                            End If
-                        End If
-                    Else
-                        DadoUnidadeDefault = "6"
-                    End If
+                Dim arquivo_dado As String = ""
+                ' As in the other export, these fields are cleared at the start of each product, so a
+                ' NULL column leaves a blank or zero value.
+                Dim Codigo As String = ""
+                Dim Descricao As String = ""
+                Dim DadoReferencia As String = ""
+                Dim DadoStringPreco As String = ""
+                Dim DadoValidadeDesconto As String = ""
+                Dim DadoSetor As String = ""
+                Dim DadoUnidadeDefault As String = ""
+                Dim DadoVariavel As String = ""
+                Dim DadoPreco As String = ""
+                Dim DadoReceita As String = ""
 
 
-                    If Not IsDBNull(MyReader("Receita")) Then
-                        DadoReceita = FuncoesDados.UsarCLS.Formata_Numero_Fixo(MyReader("Receita"), 2, 0)
-                    End If
-                    If Not IsDBNull(MyReader("Validade1")) Then
-                        DadoVariavel = FuncoesDados.UsarCLS.Formata_Numero_Fixo(MyReader("Validade1"), 3, 0)
-                    End If
+                MyReader = MyCommand.ExecuteReader()
+
+                While MyReader.Read
+
                     If Not IsDBNull(MyReader("Código Produto")) Then
-                        Codigo = FuncoesDados.UsarCLS.Formata_Numero_Fixo(MyReader("Código Produto"), 4, 0)
+                        'CADASTRO PRODUTOS
+                        Descricao = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 20, 1)
+                        DadoSetor = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 25, 1)
+                        DadoValidadeDesconto = FuncoesDados.UsarCLS.Formata_Texto_Fixo("", 5, 1)
+                        DadoReceita = FuncoesDados.UsarCLS.Formata_Numero_Fixo(0, 2, 0)
+                        DadoVariavel = FuncoesDados.UsarCLS.Formata_Numero_Fixo(0, 3, 0)
+                        DadoPreco = CDbl(0).ToString("000000.00")
+                        If Not IsDBNull(MyReader("Nome Produto")) Then
+                            Descricao = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Nome Produto"), 1, 20), 20, 1)
+                        End If
+                        If Not IsDBNull(MyReader("Setor")) Then
+                            DadoSetor = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Setor"), 1, 25), 25, 1)
+                        End If
+                        If Not IsDBNull(MyReader("Código Referência")) Then
+                            DadoReferencia = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Código Referência"), 1, 50), 50, 1)
+                        End If
+                        If Not IsDBNull(MyReader("Validade2")) Then
+                            DadoValidadeDesconto = FuncoesDados.UsarCLS.Formata_Texto_Fixo(Mid(MyReader("Validade2"), 1, 5), 5, 1)
+                        End If
+
+                        If Not IsDBNull(MyReader("Unidade")) Then
+                            ' Same split with codes: "KG" maps to "1", and everything else, NULL
+                            ' included, maps to "6".
+                            If Mid(MyReader("Unidade"), 1, 1) = "U" Or Mid(MyReader("Unidade"), 1, 1) = "P" Then
+                                DadoUnidadeDefault = "6"
+                            Else
+                                If MyReader("Unidade") = "KG" Then
+                                    DadoUnidadeDefault = "1"
+                                Else
+                                    DadoUnidadeDefault = "6"
+                                End If
+                            End If
+                        Else
+                            DadoUnidadeDefault = "6"
+                        End If
+
+
+                        If Not IsDBNull(MyReader("Receita")) Then
+                            DadoReceita = FuncoesDados.UsarCLS.Formata_Numero_Fixo(MyReader("Receita"), 2, 0)
+                        End If
+                        If Not IsDBNull(MyReader("Validade1")) Then
+                            DadoVariavel = FuncoesDados.UsarCLS.Formata_Numero_Fixo(MyReader("Validade1"), 3, 0)
+                        End If
+                        If Not IsDBNull(MyReader("Código Produto")) Then
+                            Codigo = FuncoesDados.UsarCLS.Formata_Numero_Fixo(MyReader("Código Produto"), 4, 0)
+                        End If
+                        If Not IsDBNull(MyReader("Preço Venda")) Then
+                            ' Six integer digits here, so 12.5 becomes "000012,50", then "00001250"
+                            ' once the comma is removed.
+                            DadoPreco = CDbl(MyReader("Preço Venda")).ToString("000000.00")
+                        End If
+
+                        ' Same rule with a four-digit field, so 9999 is written and 10000 is skipped.
+                        ' Each kept product gets one line of space-separated fields.
+                        Dim id_baleado As Long = Util.Numero.c_double(MyReader("Código Produto"))
+                        'CASO SEJA MENOR DO DEU ou igual grava a balança
+                        If Len(CStr(id_baleado).Trim) <= 4 Then
+
+                            'CADASTRO PARA A BALANÇA
+                            ' The line is led by the RF marker, with single spaces between fields.
+                            arquivo_dado = arquivo_dado + _
+                                        CodigoRF + " " + _
+                                        Codigo + " " + _
+                                        DadoUnidadeDefault + " " + _
+                                        Descricao + " " + _
+                                        Replace(DadoPreco, ",", "") + " " + _
+                                        DadoVariavel + " " + _
+                                        DadoValidadeDesconto + " " + _
+                                        DadoReceita + " " + _
+                                        DadoSetor + FuncoesDados.UsarCLS.PulaLinhaImpressao
+
+
+                        End If
                     End If
-                    If Not IsDBNull(MyReader("Preço Venda")) Then
-                        ' Six integer digits here, so 12.5 becomes "000012,50", then "00001250"
-                        ' once the comma is removed.
-                        DadoPreco = CDbl(MyReader("Preço Venda")).ToString("000000.00")
-                    End If
+                End While
+                ConexaoSQL.Close()
 
-                    ' Same rule with a four-digit field, so 9999 is written and 10000 is skipped.
-                    ' Each kept product gets one line of space-separated fields.
-                    Dim id_baleado As Long = Util.Numero.c_double(MyReader("Código Produto"))
-                    'CASO SEJA MENOR DO DEU ou igual grava a balança
-                    If Len(CStr(id_baleado).Trim) <= 4 Then
+                Cursor = Cursors.Default
 
-                        'CADASTRO PARA A BALANÇA
-                        ' The line is led by the RF marker, with single spaces between fields.
-                        arquivo_dado = arquivo_dado + _
-                                    CodigoRF + " " + _
-                                    Codigo + " " + _
-                                    DadoUnidadeDefault + " " + _
-                                    Descricao + " " + _
-                                    Replace(DadoPreco, ",", "") + " " + _
-                                    DadoVariavel + " " + _
-                                    DadoValidadeDesconto + " " + _
-                                    DadoReceita + " " + _
-                                    DadoSetor + FuncoesDados.UsarCLS.PulaLinhaImpressao
-
-
-                    End If
+                If FuncoesDados.UsarCLS.Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\PRODUTOS.TXT", arquivo_dado) = False Then
+                    MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT", 16, FuncoesDados.UsarCLS.paf_nome)
+                Else
+                    MsgBox("Arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT gravado com sucesso.", 64, FuncoesDados.UsarCLS.paf_nome)
                 End If
-            End While
-            ConexaoSQL.Close()
-
-            Cursor = Cursors.Default
-
-            If FuncoesDados.UsarCLS.Grava_Arquivo_Texto("C:\MS\MISTERCHEFNET\PRODUTOS.TXT", arquivo_dado) = False Then
-                MsgBox("Erro ao gravar o arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT", 16, FuncoesDados.UsarCLS.paf_nome)
-            Else
-                MsgBox("Arquivo C:\MS\MISTERCHEFNET\PRODUTOS.TXT gravado com sucesso.", 64, FuncoesDados.UsarCLS.paf_nome)
-            End If
             End Using
 
         Catch ex As Exception

@@ -408,18 +408,18 @@ Public Class FRM_Lista_Produtos
                 ' does not build), this block assigns Selecao again for indexes 0 to 4, replacing
                 ' whatever the blocks above built, so this is the query that actually runs.
                 If TipoBusca <> "Cardápio Fracionados" OrElse cbTipoBusca.SelectedIndex = 4 Then
-                Select Case cbTipoBusca.SelectedIndex
-                    Case 0 'Código
-                        Selecao = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Código Produto]=" & Formata_Numerico_Dados(txtBuscaRapida.Text) & Filtro & " And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
-                    Case 1 'Produto
-                        Selecao = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Nome Produto] like '%" & txtBuscaRapida.Text.Replace("'", "''") & "%'" & Filtro & " And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
-                    Case 2 'Grupo
-                        Selecao = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Grupo] like '%" & txtBuscaRapida.Text.Replace("'", "''") & "%'" & Filtro & " And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
-                    Case 3 'Subgrupo
-                        Selecao = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Subgrupo] like '%" & txtBuscaRapida.Text.Replace("'", "''") & "%'" & Filtro & " And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
-                    Case 4 'código referência
-                        Selecao = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Código Referência] like '%" & txtBuscaRapida.Text.Replace("'", "''") & "%'" & Filtro & " And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
-                End Select
+                    Select Case cbTipoBusca.SelectedIndex
+                        Case 0 'Código
+                            Selecao = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Código Produto]=" & Formata_Numerico_Dados(txtBuscaRapida.Text) & Filtro & " And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
+                        Case 1 'Produto
+                            Selecao = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Nome Produto] like '%" & txtBuscaRapida.Text.Replace("'", "''") & "%'" & Filtro & " And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
+                        Case 2 'Grupo
+                            Selecao = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Grupo] like '%" & txtBuscaRapida.Text.Replace("'", "''") & "%'" & Filtro & " And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
+                        Case 3 'Subgrupo
+                            Selecao = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Subgrupo] like '%" & txtBuscaRapida.Text.Replace("'", "''") & "%'" & Filtro & " And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
+                        Case 4 'código referência
+                            Selecao = "Select [Código Produto],[Nome Produto],Grupo,Subgrupo,[Preço Compra],[Preço Venda],[Unidade],[Unidade Compra], Tributo, Imposto,[Código Referência],[Código Fornecedor] From Estoque where [Código Referência] like '%" & txtBuscaRapida.Text.Replace("'", "''") & "%'" & Filtro & " And [Loja]= " & Formata_Numerico_Dados(ConfigLoja)
+                    End Select
                 End If
             End If
 
