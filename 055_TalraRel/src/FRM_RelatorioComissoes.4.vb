@@ -16,7 +16,7 @@ Partial Public Class FRM_RelatorioComissoes
             Me.GridView2.ClearGrouping()
 
             ' Group levels are numbered in a fixed order: store (multi-store licence only),
-            ' attendant, date, period, group, subgroup. Grupo only advances for levels in use, so
+            ' attendant, period, group, subgroup. Grupo only advances for levels in use, so
             ' the indexes stay contiguous.
             Dim Grupo As Integer = 0
             Dim Detalhe As Integer = 0
@@ -39,15 +39,6 @@ Partial Public Class FRM_RelatorioComissoes
             Me.ColNomeAtendente.Group()
             Me.ColNomeAtendente.Visible = False
             Grupo = Grupo + 1
-
-            Dim DataProdutoCol As DevExpress.XtraGrid.Columns.GridColumn = Me.GridView2.Columns(Me.ColDataCaixa.FieldName)
-            If Me.ChkData.Checked = True AndAlso DataProdutoCol IsNot Nothing Then
-                DataProdutoCol.Visible = True
-                DataProdutoCol.GroupIndex = Grupo
-                DataProdutoCol.Group()
-                DataProdutoCol.Visible = False
-                Grupo = Grupo + 1
-            End If
 
             If Me.chkPeriodo.Checked Then
 
