@@ -169,26 +169,26 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
 
             Using sqlconexao As New SqlConnection(ConexaoFuncoesDados)
 
-            ' The command is the procedure name, the store code and an empty second argument.
-            ' Selection calls the same card procedure with the card code in that second position
-            ' instead.
-            Dim sqlmemoria As New SqlCommand(Sqlinsert & Formata_Numerico_Dados(UsarCLS.ConfigLoja) & ",''", sqlconexao)
+                ' The command is the procedure name, the store code and an empty second argument.
+                ' Selection calls the same card procedure with the card code in that second position
+                ' instead.
+                Dim sqlmemoria As New SqlCommand(Sqlinsert & Formata_Numerico_Dados(UsarCLS.ConfigLoja) & ",''", sqlconexao)
 
-            Dim ExecSql As SqlDataReader
+                Dim ExecSql As SqlDataReader
 
-            sqlconexao.Open()
+                sqlconexao.Open()
 
-            ExecSql = sqlmemoria.ExecuteReader
+                ExecSql = sqlmemoria.ExecuteReader
 
-            Do While ExecSql.Read
+                Do While ExecSql.Read
 
-                ' If adding a row fails, this returns False and leaves the rows added so far in
-                ' the list.
-                If Not GradeTicketTEFADD(ListViewObs, ExecSql(NomeCampo), ExecSql(NomeCampo2)) Then
-                    Exit Function
-                End If
+                    ' If adding a row fails, this returns False and leaves the rows added so far in
+                    ' the list.
+                    If Not GradeTicketTEFADD(ListViewObs, ExecSql(NomeCampo), ExecSql(NomeCampo2)) Then
+                        Exit Function
+                    End If
 
-            Loop
+                Loop
             End Using
 
             Try
