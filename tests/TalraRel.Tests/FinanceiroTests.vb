@@ -203,15 +203,7 @@ Public Class FinanceiroTests
                 compensacao = Conduz(Of FRM_Compensa_Debito_Automatico)(
                     Sub(c)
                         ' the file chosen in the open dialog
-                        escolha = New Timer With {.Interval = 150}
-                        AddHandler escolha.Tick, Sub()
-                                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.GetType().Name = "DialogForm").ToList()
-                                                         Dim dialogo = Tela.Membro(f, "owner")
-                                                         CType(GetType(FileDialog).GetField("fileNameComboBox", Tela.Flags).GetValue(dialogo), Control).Text = arquivo
-                                                         CType(GetType(FileDialog).GetField("openSaveButton", Tela.Flags).GetValue(dialogo), Button).PerformClick()
-                                                     Next
-                                                 End Sub
-                        escolha.Start()
+                        escolha = RelatoriosTests.SalvandoComo(arquivo)
                         CType(Tela.Membro(c, "btnArquivo"), Button).PerformClick()
                         Tela.Clica(c, "btnMenuConfirmar")
                         Tela.Clica(c, "btnMenuConfirmar")

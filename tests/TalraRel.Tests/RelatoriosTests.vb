@@ -82,8 +82,8 @@ Public Class RelatoriosTests
         Return Enumerable.Range(0, vista.DataRowCount).Select(Function(i) vista.GetRowCellDisplayText(i, campo)).ToList()
     End Function
 
-    ''' <summary>Answers the save dialog the export opens with <paramref name="arquivo"/>.</summary>
-    Private Shared Function SalvandoComo(ByVal arquivo As String) As Timer
+    ''' <summary>Answers the save dialog the export opens (or an open dialog) with <paramref name="arquivo"/>.</summary>
+    Friend Shared Function SalvandoComo(ByVal arquivo As String) As Timer
         Dim relogio As New Timer With {.Interval = 150}
         AddHandler relogio.Tick, Sub()
                                      For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.GetType().Name = "DialogForm").ToList()
