@@ -288,7 +288,7 @@ Public Class FRM_RelatorioProdutosSetor
         Dim foot As PageFooterArea
         Dim prt As PrintableComponentLink
         Try
-            If GridView2.DataRowCount = 0 Then MsgBox("Lista sem dados !", MsgBoxStyle.AbortRetryIgnore, Config.paf_nome) : Exit Function
+            If GridView2.DataRowCount = 0 Then MsgBox("Lista sem dados !", MsgBoxStyle.Information, Config.paf_nome) : Exit Function
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             Dim ps As PrintingSystem = New PrintingSystem
             prt = New PrintableComponentLink(ps)
@@ -317,6 +317,7 @@ Public Class FRM_RelatorioProdutosSetor
             prt.PrintingSystem.ShowMarginsWarning = False
             prt.CreateDocument()
             prt.ShowPreviewDialog()
+            prt.Dispose() : ps.Dispose()
             Acc = True
         Catch ex As Exception
             MontaMsgErro(ex.Message, True)
@@ -505,6 +506,7 @@ Public Class FRM_RelatorioProdutosSetor
             Coluna.Visible = True : Coluna.Width = 150
             ' Group summaries are added only when more than one store is marked or a register,
             ' shift or operator grouping is on.
+            GridView2.GroupSummary.Clear()
             If ContaGroup > 1 Or ChkCaixa.Checked Or ChkOperador.Checked Or ChkPeriodo.Checked Then
                 GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "BALCÃO", GridView2.Columns("BALCÃO"), "{0:n2}")
                 GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "CARTÃO", GridView2.Columns("CARTÃO"), "{0:n2}")
