@@ -39,6 +39,8 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
         ' columns could no longer be found by name.
         RemoveColunasProvisorias()
 
+        PreparaDataset = True
+
         Try
             For I As Integer = 0 To RsConfere.Tables(0).Rows.Count - 1
                 ' A NULL terminal number becomes terminal 0. This only occurs when ChkCaixas is
@@ -58,11 +60,12 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
 
         Catch ex As System.Exception
             GridControlTerminal.DataSource = Nothing
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
+            PreparaDataset = False
         End Try
 
         AdicionaColunasTerminais()
-
-        PreparaDataset = True
 
         lblAguarde.Visible = False
         Me.Cursor = Cursors.Default
@@ -226,13 +229,13 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
                         ' Each subquery is aliased 'TerminalN'. This must match the FieldName
                         ' "Terminal" & N given in AdicionaColunasTerminais, or the column stays
                         ' empty.
-                        Sql = Sql & " (Select Sum(Quantidade) from Produto (nolock) where [Nº Terminal]=" & GridView1.GetRowCellDisplayText(I, "Terminal") & "  AND [Código Produto]=C.[Código Produto] and " & Selecao & " and [Grupo] = C.Grupo and [SubGrupo] = C.SubGrupo)  'Terminal" & GridView1.GetRowCellDisplayText(I, "Terminal") & "',"
+                        Sql = Sql & " (Select Sum(Quantidade) from Produto (nolock) where [Nº Terminal]=" & GridView1.GetRowCellDisplayText(I, "Terminal") & "  AND [Código Produto]=C.[Código Produto] and " & Selecao & " and [Grupo] = C.Grupo and [SubGrupo] = C.SubGrupo and [Composição] = 0)  'Terminal" & GridView1.GetRowCellDisplayText(I, "Terminal") & "',"
                     Else
                         ' When [1/3] is 1, the value is price times quantity, unrounded. Otherwise
                         ' negative quantities count as 0, and the product is truncated (ROUND with
                         ' a nonzero third argument) to 2 decimals. For example, 3 x 1.999 = 5.997
                         ' gives 5.99, and a quantity of -2 gives 0.
-                        Sql = Sql & " (Select SUM(convert(DECIMAL(12, 5),CASE [1/3]	WHEN 1 THEN convert(DECIMAL(12, 5), [Preço]) * Quantidade ELSE (round(convert(DECIMAL(12, 5), (CASE WHEN Quantidade < 0	THEN 0 ELSE Quantidade END * Preço)), 2, 2))END)) from Produto (nolock) where [Nº Terminal]=" & GridView1.GetRowCellDisplayText(I, "Terminal") & "  AND [Código Produto]=C.[Código Produto] and " & Selecao & " and [Grupo] = C.Grupo and [SubGrupo] = C.SubGrupo)  'Terminal" & GridView1.GetRowCellDisplayText(I, "Terminal") & "',"
+                        Sql = Sql & " (Select SUM(convert(DECIMAL(12, 5),CASE [1/3]	WHEN 1 THEN convert(DECIMAL(12, 5), [Preço]) * Quantidade ELSE (round(convert(DECIMAL(12, 5), (CASE WHEN Quantidade < 0	THEN 0 ELSE Quantidade END * Preço)), 2, 2))END)) from Produto (nolock) where [Nº Terminal]=" & GridView1.GetRowCellDisplayText(I, "Terminal") & "  AND [Código Produto]=C.[Código Produto] and " & Selecao & " and [Grupo] = C.Grupo and [SubGrupo] = C.SubGrupo and [Composição] = 0)  'Terminal" & GridView1.GetRowCellDisplayText(I, "Terminal") & "',"
 
                     End If
                     If SelecaoTerminais = "" Then
@@ -379,7 +382,8 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
             End If
 
         Catch ex As System.Exception
-
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
 
     End Sub
@@ -402,7 +406,7 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
     End Sub
 
     Public Sub ImprimeProdutos()
-        Dim link As DevExpress.XtraPrinting.PrintableComponentLink
+        Dim link As DevExpress.XtraPrinting.PrintableComponentLink = Nothing
         Dim pageFooterArea As DevExpress.XtraPrinting.PageFooterArea
         Dim footerEvenPage As DevExpress.XtraPrinting.PageHeaderFooter
 
@@ -413,6 +417,8 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
             Exit Sub
         End If
         Cursor.Current = Cursors.WaitCursor
+        Dim DataUmFiltro As String = FuncoesDados.arzDataUmRelatorio
+        Dim DataDoisFiltro As String = FuncoesDados.arzDataDoisRelatorio
         Try
 
 
@@ -423,8 +429,8 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
 
             ' Subscribe to the CreateMarginalHeaderArea event to provide a dynamic header text. 
             FuncoesDados.TituloRelatorio = "Venda de produtos por terminais"
-            ' These shared fields now hold the date box text for the report header. They replace
-            ' the SQL-formatted values Filtrar stored.
+            ' These shared fields hold the date box text for the report header while printing.
+            ' The SQL-formatted values Filtrar stored are put back afterwards.
             FuncoesDados.arzDataUmRelatorio = txtDataInicio.Text
             FuncoesDados.arzDataDoisRelatorio = txtDataFim.Text
             AddHandler link.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
@@ -457,6 +463,13 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
             link.ShowPreviewDialog()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
+        Finally
+            FuncoesDados.arzDataUmRelatorio = DataUmFiltro
+            FuncoesDados.arzDataDoisRelatorio = DataDoisFiltro
+            If link IsNot Nothing Then
+                If link.PrintingSystem IsNot Nothing Then link.PrintingSystem.Dispose()
+                link.Dispose()
+            End If
         End Try
         Cursor.Current = Cursors.Default
     End Sub
@@ -484,12 +497,20 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
         ' each one. A missing Total column is ignored silently.
         For I = 0 To GridView1.DataRowCount - 1
             Try
+                For J As Integer = GridView2.GroupSummary.Count - 1 To 0 Step -1
+                    If GridView2.GroupSummary(J).FieldName = "Terminal" & GridView1.GetRowCellDisplayText(I, "Terminal") Then
+                        GridView2.GroupSummary.RemoveAt(J)
+                    End If
+                Next
                 GridView2.Columns.Remove(GridView2.Columns("Terminal" & GridView1.GetRowCellDisplayText(I, "Terminal")))
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
         Next
         Try
+            For J As Integer = GridView2.GroupSummary.Count - 1 To 0 Step -1
+                If GridView2.GroupSummary(J).FieldName = "Total" Then GridView2.GroupSummary.RemoveAt(J)
+            Next
             GridView2.Columns.Remove(GridView2.Columns("Total"))
         Catch ex As Exception
 
