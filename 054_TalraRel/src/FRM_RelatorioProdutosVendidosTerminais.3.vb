@@ -52,8 +52,7 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
             GridView2.GroupSummary.Add(SummaryItemType.Sum, "Total", ColCodigo, "{0:n2}")
         End If
         ColCodigo.Visible = True
-        ' Comprimento is only recalculated further down, so this uses the width from the previous
-        ' call (zero on the first).
+        ' Comprimento is only recalculated further down, where this width is set again.
         ColCodigo.Width = Comprimento
         ColCodigo.VisibleIndex = 1 + Indice
         Indice += 1
@@ -68,12 +67,13 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
         ' The 100 and 200 match the product code and name widths set below. For example, a 1160 px
         ' grid leaves 800.
         Dim TotalLargura As Object = CInt(GridControl1.Width) - 60 - 100 - 200
-        If TotalLargura = 0 Then
+        If TotalLargura <= 0 Then
             TotalLargura = 600
         End If
         ' The +1 reserves a share for Total. For example, 800 px and 3 checked terminals give 800
         ' / 4 = 200 per column.
         Comprimento = TotalLargura / (TotalColunas + 1)
+        ColCodigo.Width = Comprimento
         GridView2.Columns("Código Produto").Width = 100
         GridView2.Columns("Nome Produto").Width = 200
         For i As Integer = 0 To GridView1.DataRowCount - 1
@@ -158,8 +158,9 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
             End If
             FuncoesDados.ExportaRelatoriosExcel(GridControl1, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosVendaProdutosTerminais.xls", "Arquivos Excel (*.xls)|*.xls")
         Catch ex As Exception
-            ' On failure only the cursor is restored, and no message is shown.
+            ' On failure the cursor is restored and the error message is shown.
             Me.Cursor = Cursors.Default
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
     End Sub
 
@@ -172,6 +173,7 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
             FuncoesDados.ExportaRelatoriosTXT(GridView2, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosVendaProdutosTerminais.txt", "Arquivos Texto (*.txt)|*.txt", "", True)
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
     End Sub
 
@@ -184,6 +186,7 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
             FuncoesDados.ExportaRelatoriosHTML(GridView2, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosVendaProdutosTerminais.html", "Arquivos Texto (*.html)|*.html")
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
     End Sub
 
