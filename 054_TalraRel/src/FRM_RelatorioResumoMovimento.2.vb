@@ -160,8 +160,8 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
     Private Function AdicionaTicketMedio() As Boolean
         Dim controle As Boolean = False
+        Dim con As SqlClient.SqlConnection = Nothing
         Try
-            Dim con As SqlClient.SqlConnection
             Dim ler As SqlClient.SqlDataReader
             Dim Comando As String
             Dim achou As Boolean
@@ -300,7 +300,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             End If
 
             Comando = "SELECT SUM(R.Quantidade * R.[Preço]) / " & _
-                                    "(SELECT SUM([Número Pessoas]) FROM Caixa WHERE [Data Caixa] >= " & DataInicial & " AND [Data Caixa]<= " & DataFinal & " AND " & SelecaoLojas & PeriodoEscolhido & " ) 'Valor' " & _
+                                    "NULLIF((SELECT SUM([Número Pessoas]) FROM Caixa WHERE [Data Caixa] >= " & DataInicial & " AND [Data Caixa]<= " & DataFinal & " AND " & SelecaoLojas & PeriodoEscolhido & " ), 0) 'Valor' " & _
                             "FROM [Produto] R WHERE R.[Data Caixa] >= " & DataInicial & " AND R.[Data Caixa]<= " & DataFinal & " AND R.[Composição] = 0 AND " & SelecaoLojasC & PeriodoEscolhido
 
             Grava_Arquivo_Texto("C:\Ms\Misterchefnet\Comando.txt", Comando)
@@ -336,6 +336,8 @@ Partial Public Class FRM_RelatorioResumoMovimento
         Catch ex As System.Exception
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
 
 
