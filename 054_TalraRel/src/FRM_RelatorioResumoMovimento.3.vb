@@ -39,7 +39,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
                     ' already be complete SQL literals. SelecaoLojas must be a full condition,
                     ' because it follows AND. PeriodoEscolhido is appended directly, so it must
                     ' carry its own leading connector or be empty.
-                    StrSQL = StrSQL & "WHERE [Data Caixa] >= " & DataInicial & " AND [Data Caixa] <= " & DataFinal & " AND Setor = 'BALCAO' AND " & SelecaoLojas & PeriodoEscolhido
+                    StrSQL = StrSQL & "WHERE [Data Caixa] >= " & DataInicial & " AND [Data Caixa] <= " & DataFinal & " AND Setor = 'BALCÃO' AND " & SelecaoLojas & PeriodoEscolhido
                 Else
                     StrSQL = "SELECT " & vbCrLf
                     StrSQL &= "    SUM(P.[Quantidade]) 'Valor'" & vbCrLf
@@ -259,7 +259,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
                 StrSQL = "SELECT (SUM(CASE [1/3] 	WHEN 1 THEN convert(DECIMAL(12, 5),[Preço]) * Quantidade ELSE (round(convert(DECIMAL(12, 4), (CASE WHEN Quantidade < 0 THEN 0 ELSE Quantidade END * Preço )), 2, 2)) END)) / "
                 ' The people total covers every sector except CRÉDITO, whichever sector flags are
                 ' switched off. So the average can differ from the sum of the PESSOAS rows above.
-                StrSQL = StrSQL & "(SELECT SUM([Número Pessoas]) FROM Caixa WHERE [Data Caixa] >= " & DataInicial & " AND [Data Caixa]<= " & DataFinal & " AND " & SelecaoLojas & PeriodoEscolhido & " AND Setor != 'CRÉDITO') 'Valor' "
+                StrSQL = StrSQL & "(SELECT NULLIF(SUM([Número Pessoas]), 0) FROM Caixa WHERE [Data Caixa] >= " & DataInicial & " AND [Data Caixa]<= " & DataFinal & " AND " & SelecaoLojas & PeriodoEscolhido & " AND Setor != 'CRÉDITO') 'Valor' "
                 ' Produto is aliased R here, so SelecaoLojasC can be used without rewriting. Only
                 ' Período needs the R. prefix.
                 StrSQL = StrSQL & "FROM [Produto] R WHERE R.[Data Caixa] >= " & DataInicial & " AND R.[Data Caixa]<= " & DataFinal & " AND R.[Composição] = 0 AND " & SelecaoLojasC & PeriodoEscolhido.Replace("Período", "R.Período")
