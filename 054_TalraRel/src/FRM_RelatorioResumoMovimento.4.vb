@@ -309,6 +309,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             myConnection = New SqlClient.SqlConnection(ConexaoFuncoesDados)
             Cmd = New SqlClient.SqlCommand(Comando, myConnection)
             myConnection.Open()
+            Try
             DataReader = Cmd.ExecuteReader
             Do While DataReader.Read
                 LinhaDataRow = DataTable_Resumo.NewRow
@@ -323,7 +324,9 @@ Partial Public Class FRM_RelatorioResumoMovimento
                 Achou = True
             Loop
             DataReader.Close()
+            Finally
             myConnection.Close()
+            End Try
 
             AdicionaProdutosFornecedor = True
 
