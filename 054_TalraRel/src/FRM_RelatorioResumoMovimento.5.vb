@@ -102,12 +102,12 @@ Partial Public Class FRM_RelatorioResumoMovimento
     Private Function AdicionaProdutosALVAVEX() As Boolean
 
         AdicionaProdutosALVAVEX = False
+        Dim Conexao_SQL_Server As SqlClient.SqlConnection = Nothing
+        Dim SQL_Server_Reader As SqlClient.SqlDataReader = Nothing
 
         Try
             Dim Comando_SQL As String
-            Dim Conexao_SQL_Server As SqlClient.SqlConnection
             Dim Comando_SQLServer As SqlClient.SqlCommand
-            Dim SQL_Server_Reader As SqlClient.SqlDataReader
             Dim SQL_Server_Reader2 As SqlClient.SqlDataReader
             Dim Teste2 As String
             Dim Valor_Produto As String
@@ -244,6 +244,9 @@ Partial Public Class FRM_RelatorioResumoMovimento
         Catch ex As Exception
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
+        Finally
+            If SQL_Server_Reader IsNot Nothing Then SQL_Server_Reader.Close()
+            If Conexao_SQL_Server IsNot Nothing Then Conexao_SQL_Server.Close()
         End Try
 
     End Function
@@ -404,12 +407,12 @@ Partial Public Class FRM_RelatorioResumoMovimento
     Private Function AdicionaProdutosDorvotro() As Boolean
 
         AdicionaProdutosDorvotro = False
+        Dim Conexao_SQL_Server As SqlClient.SqlConnection = Nothing
+        Dim SQL_Server_Reader As SqlClient.SqlDataReader = Nothing
 
         Try
             Dim Comando_SQL As String
-            Dim Conexao_SQL_Server As SqlClient.SqlConnection
             Dim Comando_SQLServer As SqlClient.SqlCommand
-            Dim SQL_Server_Reader As SqlClient.SqlDataReader
             Dim Teste2 As String
             Dim Valor_Produto As String
             Dim Valor_Comanda As Double
@@ -514,11 +517,11 @@ Partial Public Class FRM_RelatorioResumoMovimento
             LinhaDataRow("Tipo") = "7.FRANQUIA 2"
             LinhaDataRow("Descrição") = "TICKET MEDIO"
 
-            ' Divides the products total by the coupon count, for example 800.00 / 32 = 25.00. The
-            ' 0/0 case is caught by the text check below and shown as zero.
+            ' Divides the products total by the coupon count, for example 800.00 / 32 = 25.00. A
+            ' coupon count of zero is shown as zero.
             valorTicket = FormataPreco(CDblMister(Valor_Produto) / CDblMister(QuantidadeComanda))
 
-            If valorTicket = "NaN (Não é u" Then
+            If valorTicket = "NaN (Não é u" OrElse CDblMister(QuantidadeComanda) = 0 Then
                 LinhaDataRow("Mulher") = FormataPreco(0)
             Else
                 LinhaDataRow("Mulher") = valorTicket
@@ -533,6 +536,9 @@ Partial Public Class FRM_RelatorioResumoMovimento
         Catch ex As Exception
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
+        Finally
+            If SQL_Server_Reader IsNot Nothing Then SQL_Server_Reader.Close()
+            If Conexao_SQL_Server IsNot Nothing Then Conexao_SQL_Server.Close()
         End Try
 
     End Function
