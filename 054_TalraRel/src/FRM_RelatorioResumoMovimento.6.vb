@@ -21,7 +21,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             ' The statement is written to the file before it runs, so the file holds it even when
             ' execution fails.
             FuncoesDados.Grava_Arquivo_Texto("C:\Ms\Misterchefnet\Comando.txt", valor)
-            Dim con As New SqlConnection(FuncoesDados.ConexaoFuncoesDados)
+            Using con As New SqlConnection(FuncoesDados.ConexaoFuncoesDados)
             Dim cmd As New SqlCommand(valor, con)
 
             con.Open()
@@ -58,6 +58,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             con.Close()
             ' A query with no rows still returns True and adds nothing.
             Return True
+            End Using
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
@@ -164,7 +165,8 @@ Partial Public Class FRM_RelatorioResumoMovimento
             End If
             FuncoesDados.ExportaRelatoriosExcel(GridControl2, "C:\Ms\MisterChefNet\Relatorios\", "ResumoMovimento.xls", "Arquivos Excel (*.xls)|*.xls")
         Catch ex As Exception
-
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
@@ -176,7 +178,8 @@ Partial Public Class FRM_RelatorioResumoMovimento
             End If
             FuncoesDados.ExportaRelatoriosHTML(GridView2, "C:\Ms\MisterChefNet\Relatorios\", "ResumoMovimento.html", "Arquivos Texto (*.html)|*.html")
         Catch ex As Exception
-
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
@@ -188,7 +191,8 @@ Partial Public Class FRM_RelatorioResumoMovimento
             End If
             FuncoesDados.ExportaRelatoriosTXT(GridView2, "C:\Ms\MisterChefNet\Relatorios\", "ResumoMovimento.txt", "Arquivos Texto (*.txt)|*.txt", "", True)
         Catch ex As Exception
-
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Sub
 End Class
