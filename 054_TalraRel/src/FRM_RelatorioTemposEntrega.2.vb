@@ -272,7 +272,7 @@ Partial Public Class FRM_RelatorioTemposEntrega
             SQL &= " ON C.[Código Vendedor]=[Funcionários].[Código Funcionário] and "
             SQL &= " C.[Loja]=[Funcionários].[Loja] INNER JOIN  Clientes ON C.[Código Cliente] = Clientes.[Código Cliente] AND C.Loja = Clientes.Loja"
 
-            SQL &= " Where C.Entrega=1 and  C.[Tempo Total Entrega]>0 "
+            SQL &= " Where C.Entrega=1 and  C.[Tempo Total Entrega]>0 and C.Repique=0 "
             SQL &= " and C.[Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND C.[Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojasC
 
             ' Comissão is part of the grouping, so a salesperson with more than one Comissão value
@@ -334,6 +334,8 @@ Partial Public Class FRM_RelatorioTemposEntrega
             Application.DoEvents()
             ret = True
         Catch ex As Exception
+            lblAguarde.Visible = False
+            Me.Cursor = Cursors.Default
 
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
 
@@ -451,6 +453,9 @@ Partial Public Class FRM_RelatorioTemposEntrega
             If FuncoesDados.CarregaGridTotalLocal(FuncoesDados.ConexaoFuncoesDados, GridControl1, SQL, Configuracoes.Config.TemWEB) = False Then Exit Sub
 
         Catch ex As Exception
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
 
         End Try
 
