@@ -18,9 +18,10 @@ Partial Public Class FRM_RelatorioVendaAliquotaEfetiva
             FuncoesDados.ExportaRelatoriosExcel(GridControl1, "C:\Ms\DraveDex\Relatorios\", "RelatorioVendaAliquotaEfetiva.xls", "Arquivos Excel (*.xls)|*.xls")
 
         Catch ex As Exception
-            ' Any failure during export only restores the default cursor. The exception is
-            ' discarded and the user gets no message.
+            ' Any failure during export restores the default cursor and shows the error
+            ' message to the user.
             Me.Cursor = Cursors.Default
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
         End Try
     End Sub
 
@@ -37,6 +38,7 @@ Partial Public Class FRM_RelatorioVendaAliquotaEfetiva
             FuncoesDados.ExportaRelatoriosTXT(GridView2, "C:\Ms\DraveDex\Relatorios\", "RelatorioVendaAliquotaEfetiva.txt", "Arquivos Texto (*.txt)|*.txt", "", True)
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
         End Try
 
     End Sub
@@ -50,6 +52,7 @@ Partial Public Class FRM_RelatorioVendaAliquotaEfetiva
             FuncoesDados.ExportaRelatoriosHTML(GridView2, "C:\Ms\DraveDex\Relatorios\", "RelatorioVendaAliquotaEfetiva.html", "Arquivos Texto (*.html)|*.html")
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Configuracoes.Config.paf_nome)
         End Try
     End Sub
 
