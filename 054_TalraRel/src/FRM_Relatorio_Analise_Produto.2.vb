@@ -270,7 +270,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
 
             Figura = PictureBox1.Image
 
-            link110.PageHeaderFooter = brickGraphics1
+            link110.PageHeaderFooter = PAGEHEADERFOOTER
 
             ' These margins are in hundredths of an inch, so 5 is 0.05 in. The warning is turned
             ' off so margins this narrow do not trigger a prompt.
@@ -282,6 +282,10 @@ Partial Public Class FRM_Relatorio_Analise_Produto
             link110.PrintingSystem.ShowMarginsWarning = False
             link110.CreateDocument()
             link110.ShowPreviewDialog()
+            RemoveHandler link110.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
+            Dim ps110 As PrintingSystem = link110.PrintingSystem
+            link110.Dispose()
+            ps110.Dispose()
 
             ret = True
         Catch ex As Exception
@@ -296,9 +300,13 @@ Partial Public Class FRM_Relatorio_Analise_Produto
 
     Private Sub FRM_RelatorioBalancete_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Try
-            ' Paint fires on every redraw, so focus goes back to the start date each time the form
-            ' repaints.
-            txtDataInicio.Focus()
+            ' Paint fires on every redraw, so focus goes to the start date only on the first
+            ' repaint.
+            Static focoInicial As Boolean
+            If Not focoInicial Then
+                focoInicial = True
+                txtDataInicio.Focus()
+            End If
         Catch
         End Try
     End Sub
