@@ -53,11 +53,11 @@ Partial Public Class FRM_Relatorio_Analise_Produto
 
             lblAguarde.Visible = True
             Application.DoEvents()
-            Me.Cursor = Cursors.Default
+            Me.Cursor = Cursors.WaitCursor
 
             ds = New DataSet
 
-            Selecao = "SELECT * FROM [ESTOQUE] WHERE (([Produto Composto] = 0) or ([Produto Composto] = 1 and [Processado] = 1))"
+            Selecao = "SELECT * FROM [ESTOQUE] WHERE (([Produto Composto] = 0) or ([Produto Composto] = 1 and [Processado] = 1)) And ((1 = 1)"
 
             If chkIntervaloCodigos.CheckState = CheckState.Checked Then
                 If txtCodigoInicio.Text <> Nullo Then
@@ -126,7 +126,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
                 Next
             End If
 
-            Selecao = Selecao & " And Loja = " & ConfigLoja
+            Selecao = Selecao & ") And Loja = " & ConfigLoja
 
             ds = ComCLS.RetornaDataSet(ConexaoDados, Selecao, Config.TemWEB, True)
 
@@ -192,7 +192,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
 
                                 LinhaDataRow("Data Inicial") = dataini
 
-                                Selecao = "SELECT Data, Inventário FROM Inventario WHERE [Código Produto] = " & ds.Tables(0).Rows(i).Item("Código Produto") & " AND (Data > " & Formata_Data_Dados_ST(compara_data_inventario, "-", False) & " AND Data < " & Formata_Data_Dados_ST(txtDataFim.Text, "-", False) & ") AND Loja = " & ConfigLoja & " ORDER BY Data, [Código Inventario]"
+                                Selecao = "SELECT Data, Inventário FROM Inventario WHERE [Código Produto] = " & ds.Tables(0).Rows(i).Item("Código Produto") & " AND (Data > " & Formata_Data_Dados_ST(dataini, "-", False) & " AND Data < " & Formata_Data_Dados_ST(txtDataFim.Text, "-", False) & ") AND Loja = " & ConfigLoja & " ORDER BY Data, [Código Inventario]"
 
                                 If Not ComCLS.ProcuraCampoBD("Data", "Inventário", ConexaoDados, Selecao, Config.TemWEB) Then
                                     Return False
@@ -342,7 +342,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
 
                                 dt3.Rows.Add(LinhaDataRow)
 
-                                If DataFim >= txtDataFim.Text Then
+                                If CDate(DataFim) >= CDate(txtDataFim.Text) Then
                                     Exit While
                                 End If
 
@@ -501,7 +501,11 @@ Partial Public Class FRM_Relatorio_Analise_Produto
                             LinhaDataRow("Estoque Final") = FormatNumber(QtdeFinalInventario, 3)
                             QtdeConsumoTotal = CDblMister(CDblMister(QtdeInventario) + CDblMister(QtdeCompras) + CDblMister(QtdeEntradaLoja) - CDblMister(QtdeSaidaLoja) + CDblMister(QtdeEntradaEstoque) - CDblMister(QtdeSaidaEstoque) - CDblMister(QtdeSaidaAlmoxarifado) - CDblMister(QtdeFinalInventario))
                             LinhaDataRow("Consumo") = FormatNumber(QtdeConsumoTotal, 3)
-                            valorConsumoSistema = CDblMister(CDblMister(CDblMister(ds1.Tables(0).Rows(II).Item("Preço Compra")) / CDblMister(ds1.Tables(0).Rows(II).Item("Dividido por"))) * CDblMister(QtdeConsumoTotal))
+                            Uni_Divide = CDblMister(ds1.Tables(0).Rows(II).Item("Dividido por"))
+                            If CDbl(Uni_Divide) = 0 Then
+                                Uni_Divide = CDblMister(ds.Tables(0).Rows(i).Item("Dividido Por"))
+                            End If
+                            valorConsumoSistema = CDblMister(CDblMister(CDblMister(ds1.Tables(0).Rows(II).Item("Preço Compra")) / CDblMister(Uni_Divide)) * CDblMister(QtdeConsumoTotal))
                             LinhaDataRow("Valor Consumo") = FormatNumber(valorConsumoSistema, 2)
 
                             Selecao = "SELECT ISNULL(SUM(Quantidade),0) 'Quantidade' FROM Produto WHERE [Código Produto] = " & _
@@ -517,7 +521,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
                             QtdConsumoDesvio = CDblMister(CDblMister(QtdeConsumoSistema) - CDblMister(QtdeConsumoTotal))
                             LinhaDataRow("Desvio") = FormatNumber(QtdConsumoDesvio, 3)
 
-                            valorConsumoDesvio = (CDblMister(CDblMister(CDblMister(ds1.Tables(0).Rows(II).Item("Preço Compra")) / CDblMister(ds1.Tables(0).Rows(II).Item("Dividido por"))) * CDblMister(QtdConsumoDesvio)))
+                            valorConsumoDesvio = (CDblMister(CDblMister(CDblMister(ds1.Tables(0).Rows(II).Item("Preço Compra")) / CDblMister(Uni_Divide)) * CDblMister(QtdConsumoDesvio)))
                             LinhaDataRow("Valor Desvio") = FormatNumber(valorConsumoDesvio, 2)
 
                             TemRegistro = True
