@@ -210,7 +210,8 @@ Partial Public Class FRM_Relatorio_Analise_Produto
                 ' decimals and quantity columns use three. Each item looks its column up by field
                 ' name.
                 If chkTotalizadoParcial.CheckState = CheckState.Checked Then
-                    GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Compras", GridView2.Columns("Compras"), "{0:n2}")
+                    GridView2.GroupSummary.Clear()
+                    GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Compras", GridView2.Columns("Compras"), "{0:n3}")
                     GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Entradas", GridView2.Columns("Entradas"), "{0:n3}")
                     GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Entrada Loja", GridView2.Columns("Entrada Loja"), "{0:n3}")
                     GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Entrada Estoque", GridView2.Columns("Entrada Estoque"), "{0:n3}")
@@ -298,9 +299,11 @@ Partial Public Class FRM_Relatorio_Analise_Produto
     Private Sub AbreCardapio()
         Try
             TelaCardapio(1, "Compras", True, Config.TemWEB, "", False, "", 0, False)
-            ' When the lookup returns nothing, CodigoCardapio keeps whatever value it held before.
+            ' When the lookup returns nothing, CodigoCardapio is emptied.
             If ArmazenaCodigoCardapio <> "" Then
                 CodigoCardapio = ArmazenaCodigoCardapio
+            Else
+                CodigoCardapio = Nullo
             End If
         Catch ex As Exception
 
