@@ -210,7 +210,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
             ' is shown after all loaders have succeeded.
             If GridView1.DataRowCount = 0 And _
                 GridView7.DataRowCount = 0 And GridView9.DataRowCount = 0 And GridView11.DataRowCount = 0 And _
-                GridView13.DataRowCount = 0 And GridView3.DataRowCount = 0 And GridView7.DataRowCount = 0 And _
+                GridView13.DataRowCount = 0 And GridView3.DataRowCount = 0 And GridView17.DataRowCount = 0 And _
                 GridView15.DataRowCount = 0 And GridView19.DataRowCount = 0 Then
                 MontaMsgBox("Nenhum registro encontrado !", 1, Config.paf_nome)
                 LimpaeFoco(txtDataInicio, False)
