@@ -2,15 +2,15 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
     Inherits DevExpress.XtraEditors.XtraForm
 
     Private Sub btnMenuExportaSaidaTXT_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaSaidaTXT.ItemClick
-        ' Any exception raised by the export routine is discarded by the empty Catch. The click
-        ' simply returns, with no message and the form left as it was. Every handler in this form
-        ' follows the same pattern.
+        ' Any exception raised by the export routine is shown to the user in a message box. The
+        ' click then returns, with the form left as it was. The other handlers in this form use an
+        ' empty Catch.
         Try
             ' The view and the control passed together must be the same grid. Nothing here checks
             ' that they match.
             PbMenuExportaTxtFRM(Me.GridView9, Me.gcSaidas, "Saida")
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
