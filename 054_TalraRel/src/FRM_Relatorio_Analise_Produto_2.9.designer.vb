@@ -441,7 +441,7 @@ Partial Class FRM_Relatorio_Analise_Produto_2
         Me.ColDiferencaInventario.OptionsColumn.ReadOnly = True
         Me.ColDiferencaInventario.OptionsFilter.AllowAutoFilter = False
         Me.ColDiferencaInventario.OptionsFilter.AllowFilter = False
-        Me.ColDiferencaInventario.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantidade Estoque", "{0:n3}")})
+        Me.ColDiferencaInventario.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Diferença", "{0:n3}")})
         Me.ColDiferencaInventario.Visible = True
         Me.ColDiferencaInventario.VisibleIndex = 3
         Me.ColDiferencaInventario.Width = 202
