@@ -71,11 +71,12 @@ Public Class FRM_Relatorio_ComodatoConsignacao_EmAtraso
             If Not ClientesDatasetLocal Is Nothing Then
                 ClientesDatasetLocal.Dispose()
             End If
+            PreparaDataset = True ' função retornou verdadeiro
         Catch ex As Exception
             Me.GridControl2.DataSource = Nothing
+            FuncoesDados.ComCLS.cErro.GravaLogErro(ex, Me, "", False) ' grava no banco a mensagem de erro
         End Try
 
-        PreparaDataset = True ' função retornou verdadeiro
         lblAguarde.Visible = False
         Me.Cursor = Cursors.Default
         Application.DoEvents()
@@ -262,7 +263,8 @@ Public Class FRM_Relatorio_ComodatoConsignacao_EmAtraso
             Cursor.Current = Cursors.WaitCursor
 
             'Incializacao de variaveis 
-            Dim PrintableComponentLink1 As New DevExpress.XtraPrinting.PrintableComponentLink(New DevExpress.XtraPrinting.PrintingSystem)
+            Dim PrintingSystem1 As New DevExpress.XtraPrinting.PrintingSystem
+            Dim PrintableComponentLink1 As New DevExpress.XtraPrinting.PrintableComponentLink(PrintingSystem1)
             PrintableComponentLink1.Component = Me.GridControl2
 
             If FuncoesDados.Licenca_Multilojas = False Then
@@ -283,7 +285,7 @@ Public Class FRM_Relatorio_ComodatoConsignacao_EmAtraso
             ' PictureBox1 stays hidden on screen, and its image is handed to the shared print
             ' routines through FuncoesDados.Figura.
             FuncoesDados.Figura = PictureBox1.Image
-            PrintableComponentLink1.PageHeaderFooter = Nothing
+            PrintableComponentLink1.PageHeaderFooter = phf
 
             PrintableComponentLink1.Margins.Bottom = 5
             PrintableComponentLink1.Margins.Top = 5
@@ -292,6 +294,8 @@ Public Class FRM_Relatorio_ComodatoConsignacao_EmAtraso
             ' The document must be built before the preview opens, or the preview shows no pages.
             PrintableComponentLink1.CreateDocument()
             PrintableComponentLink1.ShowPreviewDialog()
+            PrintableComponentLink1.Dispose()
+            PrintingSystem1.Dispose()
 
             PrintRelatorioFRM = True
         Catch ex As Exception
