@@ -68,6 +68,9 @@ Public Class FRM_Relatorio_Comodato_Consignacao_Atraso
         AdicionaColuna(DataTABLE_Terminais, "Descrição", 2)
         AdicionaColuna(DataTABLE_Terminais, "Nº Identificação", 2)
         AdicionaColuna(DataTABLE_Terminais, "Dt. Atualização", 2)
+        AdicionaColuna(DataTABLE_Terminais, "Marcar", 4)
+        AdicionaColuna(DataTABLE_Terminais, "Terminal", 1)
+        AdicionaColuna(DataTABLE_Terminais, "Nome Terminal", 2)
         DataSET_Terminais.Tables.Add(DataTABLE_Terminais)
 
         Dim DataSETTerm As New DataSet
