@@ -403,14 +403,18 @@ Partial Public Class FRM_Relatorio_Consumo_Clientes_Detalhado
 
     Private Sub GridView5_EndGrouping(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView5.EndGrouping, GridView9.EndGrouping
         Try
-            Me.GridView5.ExpandAllGroups()
+            DirectCast(sender, DevExpress.XtraGrid.Views.Grid.GridView).ExpandAllGroups()
         Catch ex As Exception
 
         End Try
     End Sub
 
+    Private focoInicialAplicado As Boolean = False
+
     Private Sub FRM_RelatorioConsumoClientes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            If focoInicialAplicado Then Exit Sub
+            focoInicialAplicado = True
             LimpaeFoco(txtDataInicio)
         Catch ex As Exception
 
@@ -460,16 +464,16 @@ Partial Public Class FRM_Relatorio_Consumo_Clientes_Detalhado
     End Sub
 
     ''' <summary>
-    ''' A right click toggles all store groups between expanded and collapsed. The state is kept in
-    ''' ArmazenaExpandeLoja, not read from the grid.
+    ''' A right click toggles all groups of the clicked view (stores or note types) between expanded
+    ''' and collapsed. The state is kept in ArmazenaExpandeLoja, not read from the grid.
     ''' </summary>
     Private Sub GridView5_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GridView5.MouseDown, GridView9.MouseDown
         Try
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 If ArmazenaExpandeLoja Then
-                    GridView5.CollapseAllGroups() : ArmazenaExpandeLoja = False
+                    DirectCast(sender, DevExpress.XtraGrid.Views.Grid.GridView).CollapseAllGroups() : ArmazenaExpandeLoja = False
                 Else
-                    GridView5.ExpandAllGroups() : ArmazenaExpandeLoja = True
+                    DirectCast(sender, DevExpress.XtraGrid.Views.Grid.GridView).ExpandAllGroups() : ArmazenaExpandeLoja = True
                 End If
             End If
         Catch ex As Exception
