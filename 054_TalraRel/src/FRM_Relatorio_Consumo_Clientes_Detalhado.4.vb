@@ -83,7 +83,7 @@ Partial Public Class FRM_Relatorio_Consumo_Clientes_Detalhado
 
             Figura = PictureBox1.Image
 
-            link.PageHeaderFooter = brickHeader
+            link.PageHeaderFooter = phf
 
             link.Margins.Bottom = 5
             link.Margins.Top = 5
@@ -167,7 +167,7 @@ Partial Public Class FRM_Relatorio_Consumo_Clientes_Detalhado
             ' print.
             Figura = PictureBox1.Image
 
-            link.PageHeaderFooter = brickHeader
+            link.PageHeaderFooter = phf
 
             link.Margins.Bottom = 5
             link.Margins.Top = 5
