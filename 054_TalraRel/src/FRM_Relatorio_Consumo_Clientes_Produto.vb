@@ -294,6 +294,10 @@ Public Class FRM_Relatorio_Consumo_Clientes_Produto
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         Finally
             Cursor = Cursors.Default
+            If link IsNot Nothing Then
+                If link.PrintingSystem IsNot Nothing Then link.PrintingSystem.Dispose()
+                link.Dispose()
+            End If
         End Try
 
 
