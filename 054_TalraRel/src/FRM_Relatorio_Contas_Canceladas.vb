@@ -16,6 +16,7 @@ Public Class FRM_Relatorio_Contas_Canceladas
     Private ArmazenaMarcado As Boolean = False
     Private ExpandirLojas As Boolean = True
     Private SelecaoLojasC As String = ""
+    Private FocoInicialDado As Boolean = False
 
     Private Sub FRM_RelatorioProdutosCancelados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -126,19 +127,20 @@ Public Class FRM_Relatorio_Contas_Canceladas
             arzDataDoisRelatorio = Formata_Data_Dados_ST(txtDataFim.Text, "-", False)
 
             ColSerieNFCe.Visible = chkIncluirDadosNFCe.Checked
-            ' Hiding a column drops its position in the grid, so each index is set again to
-            ' restore the order of serie, number, key, protocol, status and reason.
-            ColSerieNFCe.VisibleIndex = 9
+            ' Hiding a column drops its position in the grid, so with the option on each index is
+            ' set again to restore the order of serie, number, key, protocol, status and reason;
+            ' with it off the index stays -1, as any other index would show the column again.
+            ColSerieNFCe.VisibleIndex = If(chkIncluirDadosNFCe.Checked, 9, -1)
             ColNumeroNFCe.Visible = chkIncluirDadosNFCe.Checked
-            ColNumeroNFCe.VisibleIndex = 10
+            ColNumeroNFCe.VisibleIndex = If(chkIncluirDadosNFCe.Checked, 10, -1)
             ColChaveNFCe.Visible = chkIncluirDadosNFCe.Checked
-            ColChaveNFCe.VisibleIndex = 11
+            ColChaveNFCe.VisibleIndex = If(chkIncluirDadosNFCe.Checked, 11, -1)
             ColProtocoloNFCe.Visible = chkIncluirDadosNFCe.Checked
-            ColProtocoloNFCe.VisibleIndex = 12
+            ColProtocoloNFCe.VisibleIndex = If(chkIncluirDadosNFCe.Checked, 12, -1)
             ColStatusNFCe.Visible = chkIncluirDadosNFCe.Checked
-            ColStatusNFCe.VisibleIndex = 13
+            ColStatusNFCe.VisibleIndex = If(chkIncluirDadosNFCe.Checked, 13, -1)
             ColMotivoNFCe.Visible = chkIncluirDadosNFCe.Checked
-            ColMotivoNFCe.VisibleIndex = 14
+            ColMotivoNFCe.VisibleIndex = If(chkIncluirDadosNFCe.Checked, 14, -1)
 
             ' The command passes two dates, the store list with single quotes doubled, and the
             ' NFC-e flag.
@@ -265,6 +267,9 @@ Public Class FRM_Relatorio_Contas_Canceladas
             link.Landscape = True
             link.CreateDocument()
             link.ShowPreviewDialog()
+            Dim ps As DevExpress.XtraPrinting.PrintingSystem = link.PrintingSystem
+            link.Dispose()
+            ps.Dispose()
             PrintRelatorio = True
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
@@ -276,7 +281,10 @@ Public Class FRM_Relatorio_Contas_Canceladas
 
     Private Sub FRM_RelatorioProdutosCancelados_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
-            txtDataInicio.Focus()
+            If FocoInicialDado = False Then
+                FocoInicialDado = True
+                txtDataInicio.Focus()
+            End If
         Catch ex As Exception
         End Try
     End Sub
