@@ -1681,7 +1681,7 @@ Partial Class FRM_Relatorio_Creditos_Promoter
         Me.btnMenuExportaExcelComissoes.Caption = "Créditos"
         Me.btnMenuExportaExcelComissoes.Id = 42
         Me.btnMenuExportaExcelComissoes.ImageIndex = 2
-        Me.btnMenuExportaExcelComissoes.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F5)
+        Me.btnMenuExportaExcelComissoes.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F7)
         Me.btnMenuExportaExcelComissoes.Name = "btnMenuExportaExcelComissoes"
         '
         'btnMenuExportaExcelProdutos
