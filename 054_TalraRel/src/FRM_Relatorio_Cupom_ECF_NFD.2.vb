@@ -17,8 +17,8 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
 
     Private Sub btnMenuExportaExcel_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaExcel.ItemClick
 
-        ' Any exception from the export or the message box is caught and discarded, so the user
-        ' gets no feedback on failure.
+        ' Any exception from the export or the message box is caught and its message is shown
+        ' to the user.
         Try
             ' DataRowCount counts the view's data rows, so an empty or fully filtered list shows
             ' the message instead of writing a file.
@@ -28,6 +28,7 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
                 FuncoesDados.MontaMsgBox("Lista sem dados !", 2, Config.paf_nome)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
 
         End Try
 
@@ -42,6 +43,7 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
                 FuncoesDados.MontaMsgBox("Lista sem dados !", 2, Config.paf_nome)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
 
         End Try
 
@@ -58,6 +60,7 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
                 FuncoesDados.MontaMsgBox("Lista sem dados !", 2, Config.paf_nome)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
 
         End Try
 
