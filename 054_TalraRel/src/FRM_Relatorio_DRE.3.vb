@@ -99,6 +99,9 @@ Partial Public Class FRM_Relatorio_DRE
          Link.CreateDocument()
 
          Link.ShowPreviewDialog()
+         Dim ps As PrintingSystem = Link.PrintingSystem
+         Link.Dispose()
+         ps.Dispose()
          Return True
       Catch ex As Exception
          MsgBox(ex.Message)
