@@ -253,6 +253,8 @@ Public Class FRM_Relatorio_Fechamento_Recebido
             link.CreateDocument()
 
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
             Retorno = True
 
@@ -265,7 +267,7 @@ Public Class FRM_Relatorio_Fechamento_Recebido
         Return Retorno
     End Function
 
-    Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Try
             txtDataInicio.Focus()
         Catch ex As Exception
