@@ -6,6 +6,7 @@ Public Class FRM_Relatorio_Fechamento_Recebidos_Detalhes
     Private ExpandirLojas As Boolean = True
     Private SelecaoLojas As String = ""
     Private SelecaoLojasC As String = ""
+    Private FocoInicial As Boolean = False
 
     Private Sub FRM_RelatorioComissoes_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
@@ -325,6 +326,8 @@ Public Class FRM_Relatorio_Fechamento_Recebidos_Detalhes
             WhiteLink.Margins.Right = 5
             WhiteLink.CreateDocument()
             WhiteLink.ShowPreviewDialog()
+            WhiteLink.PrintingSystem.Dispose()
+            WhiteLink.Dispose()
 
             PrintRelatorio = True
 
@@ -337,11 +340,14 @@ Public Class FRM_Relatorio_Fechamento_Recebidos_Detalhes
     End Function
 
     ''' <summary>
-    ''' This runs on every paint, so focus returns to the start date each time the form redraws.
+    ''' This acts on the first paint only, so focus starts on the start date when the form is shown.
     ''' </summary>
     Private Sub FRM_RelatorioComissoes_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            txtDataInicio.Focus()
+            If Not FocoInicial Then
+                FocoInicial = True
+                txtDataInicio.Focus()
+            End If
         Catch ex As Exception
 
         End Try
