@@ -1527,7 +1527,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
         Me.Col2030_2100.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
         Me.Col2030_2100.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum)})
         Me.Col2030_2100.Visible = True
-        Me.Col2030_2100.VisibleIndex = 48
+        Me.Col2030_2100.VisibleIndex = 42
         '
         'Col2100_2130
         '
@@ -1552,7 +1552,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
         Me.Col2100_2130.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
         Me.Col2100_2130.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum)})
         Me.Col2100_2130.Visible = True
-        Me.Col2100_2130.VisibleIndex = 49
+        Me.Col2100_2130.VisibleIndex = 43
         '
         'Col2130_2200
         '
@@ -1577,7 +1577,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
         Me.Col2130_2200.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
         Me.Col2130_2200.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum)})
         Me.Col2130_2200.Visible = True
-        Me.Col2130_2200.VisibleIndex = 42
+        Me.Col2130_2200.VisibleIndex = 44
         '
         'Col2200_2230
         '
@@ -1602,7 +1602,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
         Me.Col2200_2230.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
         Me.Col2200_2230.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum)})
         Me.Col2200_2230.Visible = True
-        Me.Col2200_2230.VisibleIndex = 43
+        Me.Col2200_2230.VisibleIndex = 45
         '
         'Col2230_2300
         '
@@ -1627,7 +1627,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
         Me.Col2230_2300.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
         Me.Col2230_2300.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum)})
         Me.Col2230_2300.Visible = True
-        Me.Col2230_2300.VisibleIndex = 44
+        Me.Col2230_2300.VisibleIndex = 46
         '
         'Col2300_2330
         '
@@ -1652,7 +1652,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
         Me.Col2300_2330.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
         Me.Col2300_2330.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum)})
         Me.Col2300_2330.Visible = True
-        Me.Col2300_2330.VisibleIndex = 45
+        Me.Col2300_2330.VisibleIndex = 47
         '
         'Col2330_0000
         '
@@ -1677,7 +1677,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
         Me.Col2330_0000.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
         Me.Col2330_0000.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum)})
         Me.Col2330_0000.Visible = True
-        Me.Col2330_0000.VisibleIndex = 46
+        Me.Col2330_0000.VisibleIndex = 48
         '
         'ColTotalDia
         '
@@ -1699,7 +1699,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
         Me.ColTotalDia.OptionsColumn.ReadOnly = True
         Me.ColTotalDia.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
         Me.ColTotalDia.Visible = True
-        Me.ColTotalDia.VisibleIndex = 47
+        Me.ColTotalDia.VisibleIndex = 49
         '
         'RepositoryItemCalcEdit2
         '
