@@ -163,15 +163,15 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
                 SqlLoja = "AND P2.[Loja] = P.[Loja] "
 
             Else
-                ' Without store grouping, the subqueries get the same store condition text as the
-                ' outer WHERE. The trailing space keeps it apart from the next fragment.
-                SqlLoja = "AND " & SelecaoLojaC & Space(1)
+                ' Without store grouping, the subqueries get the outer WHERE's store list, applied
+                ' to their own P2 rows. The trailing space keeps it apart from the next fragment.
+                SqlLoja = "AND " & Replace(SelecaoLojaC, "P.", "P2.") & Space(1)
 
             End If
 
             'Monta Comando
 
-            SqlFluxo = "SELECT "
+            SqlFluxo = "SELECT DISTINCT "
             ' A constant 0 column named Padrao is the first column of every result, whatever
             ' breakdowns are chosen.
             SqlFluxo = SqlFluxo & "	0 'Padrao', "
