@@ -20,7 +20,7 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
             End If
 
         Catch ex As Exception
-
+            FuncoesDados.ComCLS.MontaMsgBox(ex.Message, CStr(1), Config.paf_nome)
         End Try
 
     End Sub
@@ -38,7 +38,7 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
             End If
 
         Catch ex As Exception
-
+            FuncoesDados.ComCLS.MontaMsgBox(ex.Message, CStr(1), Config.paf_nome)
         End Try
 
     End Sub
@@ -55,7 +55,7 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
             End If
 
         Catch ex As Exception
-
+            FuncoesDados.ComCLS.MontaMsgBox(ex.Message, CStr(1), Config.paf_nome)
         End Try
     End Sub
 
