@@ -171,6 +171,8 @@ Partial Public Class FRM_Relatorio_Folha_de_Inventario
             pcl.CreateDocument()
 
             pcl.ShowPreviewDialog()
+            pcl.Dispose()
+            ps.Dispose()
 
 
             PrintRelatorioFRM = True
@@ -362,6 +364,7 @@ Partial Public Class FRM_Relatorio_Folha_de_Inventario
     Private Sub VerificaTotalizadorParcial()
         Try
             If chkTotalizadoParcial.CheckState = CheckState.Checked Then
+                GridView2.GroupSummary.Clear()
 
                 ' Quantities are summed with three decimals. Only custo_desvio uses two.
                 GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "venda", GridView2.Columns("venda"), "{0:n3}")
