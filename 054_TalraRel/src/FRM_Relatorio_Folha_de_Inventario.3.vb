@@ -104,6 +104,7 @@ Partial Public Class FRM_Relatorio_Folha_de_Inventario
         Try
             PrintRelatorioFRM()
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -119,6 +120,7 @@ Partial Public Class FRM_Relatorio_Folha_de_Inventario
                 FuncoesDados.MontaMsgBox("Lista sem dados !", 2, Config.paf_nome)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -131,6 +133,7 @@ Partial Public Class FRM_Relatorio_Folha_de_Inventario
                 FuncoesDados.MontaMsgBox("Lista sem dados !", 2, Config.paf_nome)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -143,6 +146,7 @@ Partial Public Class FRM_Relatorio_Folha_de_Inventario
                 FuncoesDados.MontaMsgBox("Lista sem dados !", 2, Config.paf_nome)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
