@@ -284,6 +284,7 @@ Public Class FRM_Relatorio_ListageNumeroIDentificacao
     ''' </summary>
     Private Function PrintRelatorioFRM() As Boolean
         PrintRelatorioFRM = False
+        Dim ps As PrintingSystem = Nothing
         Try
 
             If GridView1.DataRowCount = 0 Then
@@ -294,7 +295,7 @@ Public Class FRM_Relatorio_ListageNumeroIDentificacao
 
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor ' indica progresso 
 
-            Dim ps As New PrintingSystem
+            ps = New PrintingSystem
             Dim link1 As New PrintableComponentLink(ps)
             link1.Component = GridControl2
 
@@ -328,6 +329,9 @@ Public Class FRM_Relatorio_ListageNumeroIDentificacao
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", True)
         Finally
+            If ps IsNot Nothing Then
+                ps.Dispose()
+            End If
             Me.Cursor = Cursors.Default
         End Try
     End Function
