@@ -156,13 +156,13 @@ Partial Public Class FRM_Relatorio_Mapa_Resumo_ECF
             ExportaLoja = "LJ" & Replace(Replace(SelecaoLojaC, "(C.[Loja] = ", ""), ")", "")
 
             'Relatorio_Mapa_Resumo_ECF dta.DtIni ,dta.DtFim , dta.Loja
-            lblAguarde.Visible = True
-            Me.Cursor = Cursors.WaitCursor
             ' The old data is cleared and FrmColuna restores every TRIB/ICMS pair to visible,
             ' in alternating order. Columns hidden by the previous run would otherwise stay
             ' hidden for the new one.
             Me.GridControl2.DataSource = Nothing
             FrmColuna()
+            lblAguarde.Visible = True
+            Me.Cursor = Cursors.WaitCursor
             ' Procedure arguments are start date, end date and store, in that order. If the
             ' load fails, the function exits; the Finally block still resets the cursor and
             ' the label.
@@ -351,6 +351,8 @@ Partial Public Class FRM_Relatorio_Mapa_Resumo_ECF
             ' pages.
             printableLink.CreateDocument()
             printableLink.ShowPreviewDialog()
+            printableLink.PrintingSystem.Dispose()
+            printableLink.Dispose()
             ImprimeRelatorio = True
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -360,11 +362,12 @@ Partial Public Class FRM_Relatorio_Mapa_Resumo_ECF
     End Function
 
     ''' <summary>
-    ''' This runs on every repaint, sending focus back to the start date each time the form
-    ''' paints.
+    ''' This runs on the first paint only, sending focus to the start date when the form
+    ''' first paints.
     ''' </summary>
     Private Sub FRM_RelatorioComissoes_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComissoes_Paint
             FuncoesDados.LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
 
