@@ -474,6 +474,8 @@ Partial Public Class FRM_Relatorio_Producao
             PCL.CreateDocument()
             ' Show the PreviewForm.
             PCL.ShowPreviewDialog()
+            PCL.Dispose()
+            printingsystem1.Dispose()
 
             'Fim impressao
 
@@ -491,8 +493,12 @@ Partial Public Class FRM_Relatorio_Producao
 #End Region
 
 
+    Private FocoInicialDado As Boolean = False
+
     Private Sub FRM_RelatorioProdutosCMV_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            If FocoInicialDado Then Exit Sub
+            FocoInicialDado = True
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try
