@@ -16,6 +16,7 @@ Partial Public Class FRM_Relatorio_Producao
             End If
 
         Catch ex As Exception
+            FuncoesDados.MontaMsgBox(ex.Message, 1, Config.paf_nome)
 
         End Try
 
