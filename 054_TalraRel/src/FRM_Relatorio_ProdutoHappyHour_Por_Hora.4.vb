@@ -75,7 +75,7 @@ Partial Public Class FRM_Relatorio_ProdutoHappyHour_Por_Hora
         x = 0
 
         For x = 0 To GridViewSubgrupos.RowCount - 1
-            If arraySelectedRows.Item(x) = True Then
+            If arraySelectedRows.Item(GridViewSubgrupos.GetDataSourceRowIndex(x)) = True Then
                 If grupos = String.Empty Then
                     ' Doubling apostrophes keeps each name a single SQL literal, e.g. O'Neil
                     ' becomes 'O''Neil'; two picks give 'Bebidas','Chopp'.
