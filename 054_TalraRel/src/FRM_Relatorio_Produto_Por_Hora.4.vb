@@ -81,9 +81,9 @@ Partial Public Class FRM_Relatorio_Produto_Por_Hora
 
         For i = 0 To GridViewSubgrupos.RowCount - 1
 
-            ' arraySelectedRows must hold at least RowCount entries, one per grid row in the same
-            ' order.
-            If arraySelectedRows(i) = True Then
+            ' arraySelectedRows is indexed by list source row, so the visible row handle is
+            ' mapped to its data source row first.
+            If arraySelectedRows(GridViewSubgrupos.GetDataSourceRowIndex(i)) = True Then
                 If rotinas = String.Empty Then
                     ' Single quotes are doubled so a name stays inside its quoted item, e.g.
                     ' O'Neil becomes 'O''Neil'.
