@@ -9,6 +9,8 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
 
 #Region " Variaveis "
 
+    Private bFocoInicialFeito As Boolean = False
+
 #End Region
 
 #Region " Componentes "
@@ -64,8 +66,21 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
 
     Private Sub FRM_RelatorioProdutosVendidos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            ' Runs on every repaint, so focus keeps returning to the start date.
-            LimpaeFoco(txtDataInicio, False)
+            ' Runs on the first repaint only, so focus starts on the start date.
+            If Not bFocoInicialFeito Then
+                bFocoInicialFeito = True
+                LimpaeFoco(txtDataInicio, False)
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub FRM_RelatorioProdutosVendidos_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Try
+            If PictureBox1.Image IsNot Nothing Then
+                PictureBox1.Image.Dispose()
+                PictureBox1.Image = Nothing
+            End If
         Catch ex As Exception
         End Try
     End Sub
@@ -94,7 +109,9 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
             ' With no logo file, the picture stays empty and Figura is set to Nothing when
             ' printing.
             If IO.File.Exists(Config.Config_Geral_Logo_Caminho) Then
-                PictureBox1.Image = Image.FromFile(Config.Config_Geral_Logo_Caminho)
+                Using imgLogo As Image = Image.FromFile(Config.Config_Geral_Logo_Caminho)
+                    PictureBox1.Image = New Bitmap(imgLogo)
+                End Using
             End If
 
             txtDataFim.Enabled = False
