@@ -452,7 +452,7 @@ Partial Class FRM_Relatorio_Produto_Vendido_Empresa
         Me.ColProduto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
         Me.ColProduto.OptionsColumn.ReadOnly = True
         Me.ColProduto.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Like]
-        Me.ColProduto.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Cheque", "{0:n2}")})
+        Me.ColProduto.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.None, "Nome Produto", "")})
         Me.ColProduto.Visible = True
         Me.ColProduto.VisibleIndex = 1
         Me.ColProduto.Width = 266
