@@ -12,6 +12,7 @@ Public Class FRM_Relatorio_Produto_Vendido_Empresa
     Dim CarregandoTela As Boolean = True
     Dim ArmazenaDataExporta As String
     Dim ArmazenaLojaExporta As String
+    Dim FocoInicialDefinido As Boolean = False
 
     Private Sub FRM_RelatorioProdutosVendidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -278,7 +279,10 @@ Public Class FRM_Relatorio_Produto_Vendido_Empresa
 
     Private Sub FRM_RelatorioProdutosVendidos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            LimpaeFoco(txtDataInicio, False)
+            If FocoInicialDefinido = False Then
+                FocoInicialDefinido = True
+                LimpaeFoco(txtDataInicio, False)
+            End If
         Catch ex As Exception
         End Try
     End Sub
