@@ -569,7 +569,7 @@ Partial Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
         Me.ColNomeProduto.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
         Me.ColNomeProduto.OptionsColumn.ReadOnly = True
         Me.ColNomeProduto.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
-        Me.ColNomeProduto.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Cheque", "{0:n2}")})
+        Me.ColNomeProduto.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.None, "Nome Produto", "")})
         Me.ColNomeProduto.Visible = True
         Me.ColNomeProduto.VisibleIndex = 3
         Me.ColNomeProduto.Width = 241
