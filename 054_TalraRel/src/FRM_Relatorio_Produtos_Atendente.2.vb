@@ -417,6 +417,7 @@ Partial Public Class FRM_Relatorio_Produtos_Atendente
     Private Sub AjustaColuna()
 
         Try
+            Me.GridControl1.BeginUpdate()
             If Me.CarregandoTela = True Then Exit Sub
             Me.lblAguarde.Visible = True
             Me.Cursor = Cursors.WaitCursor
