@@ -21,7 +21,7 @@ Partial Public Class FRM_Relatorio_Produtos_Clientes
                 MsgBox("Lista sem dados !", MsgBoxStyle.Exclamation, Config.paf_nome)
             End If
         Catch ex As Exception
-
+            MsgBox("Erro ao exportar o arquivo: " + ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
     End Sub
 #End Region
