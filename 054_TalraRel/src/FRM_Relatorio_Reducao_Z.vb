@@ -9,6 +9,7 @@ Public Class FRM_Relatorio_Reducao_Z
     Private ExpandirLojas As Boolean = True
     Private SelecaoLojas As String = ""
     Private SelecaoLojasC As String = ""
+    Private FocoInicialFeito As Boolean = False
   
     Private Sub FRM_RelatorioComissoes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -267,7 +268,7 @@ Public Class FRM_Relatorio_Reducao_Z
             Dim Link As New DevExpress.XtraPrinting.PrintableComponentLink(New DevExpress.XtraPrinting.PrintingSystem)
 
             Link.Component = GridControl2
-            FuncoesDados.TituloRelatorio = "Fechamentos Recebidos"
+            FuncoesDados.TituloRelatorio = "Redução Z"
             ' These shared fields are overwritten with the plain editor text for the printed
             ' header. The next filter sets them again through crtdtHora.
             FuncoesDados.arzDataUmRelatorio = txtDataInicio.Text
@@ -302,7 +303,10 @@ Public Class FRM_Relatorio_Reducao_Z
 
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            Me.txtDataInicio.Focus()
+            If Not FocoInicialFeito Then
+                FocoInicialFeito = True
+                Me.txtDataInicio.Focus()
+            End If
         Catch ex As Exception
 
         End Try
