@@ -349,6 +349,9 @@ Public Class FRM_Relatorio_Registro_Analitico_Movimento_Diario
             ' Show the Preview of the created document. 
             pcl.ShowPreviewDialog()
 
+            pcl.Dispose()
+            ps.Dispose()
+
             PrintRelatorioFRM = True
         Catch ex As Exception
             Call ClassesDraveDex.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
