@@ -268,6 +268,9 @@ Public Class FRM_Relatorio_Reimpressao_Pedidos
             Link.CreateDocument()
 
             Link.ShowPreviewDialog()
+            Dim SistemaImpressao As PrintingSystem = Link.PrintingSystem
+            Link.Dispose()
+            SistemaImpressao.Dispose()
             vRetorno = True
         Catch ex As Exception
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
