@@ -7,6 +7,8 @@ Imports ClassesMisterChefNet.Configuracoes
 Partial Public Class FRM_Relatorio_Saida_Almoxarifado
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private FocoInicialAplicado As Boolean = False
+
     Private Sub FRM_RelatorioProdutosCMV_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Try
             DevExpress.Skins.SkinManager.Default.RegisterAssembly(GetType(DevExpress.UserSkins.TaldaviaMisterChefSkindefault).Assembly)
@@ -347,6 +349,10 @@ Partial Public Class FRM_Relatorio_Saida_Almoxarifado
             rptLink.CreateDocument()
             rptLink.ShowPreviewDialog()
 
+            Dim rptSistema As PrintingSystem = rptLink.PrintingSystem
+            rptLink.Dispose()
+            If rptSistema IsNot Nothing Then rptSistema.Dispose()
+
 
             PrintRelatorio = True
 
@@ -360,7 +366,10 @@ Partial Public Class FRM_Relatorio_Saida_Almoxarifado
     End Function
     Private Sub FRM_RelatorioProdutosCMV_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            LimpaeFoco(txtDataInicio, False)
+            If Not FocoInicialAplicado Then
+                FocoInicialAplicado = True
+                LimpaeFoco(txtDataInicio, False)
+            End If
         Catch ex As Exception
         End Try
     End Sub
