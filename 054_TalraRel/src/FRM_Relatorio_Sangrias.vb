@@ -15,6 +15,8 @@ Public Class FRM_Relatorio_Sangrias
     ''' </summary>
     Dim ExportaData As String
     Dim ExportaLoja As String
+    Dim DataInicioFiltro As String
+    Dim DataFimFiltro As String
 
     Private Sub FRM_RelatorioDescontos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -158,6 +160,8 @@ Public Class FRM_Relatorio_Sangrias
 
                 FuncoesDados.arzDataUmRelatorio = txtDataInicio.Text
                 FuncoesDados.arzDataDoisRelatorio = txtDataFim.Text
+                DataInicioFiltro = txtDataInicio.Text
+                DataFimFiltro = txtDataFim.Text
 
                 ' Slashes are removed so the dates can be part of a file name. The result is "DT",
                 ' the digits of the start date, "a", then the digits of the end date.
@@ -315,9 +319,9 @@ Public Class FRM_Relatorio_Sangrias
 
             Dim Link As New DevExpress.XtraPrinting.PrintableComponentLink(New DevExpress.XtraPrinting.PrintingSystem)
             Link.Component = GridControl1
-            ' The printed dates come from the editors' current text, not from the last filter run.
-            FuncoesDados.arzDataUmRelatorio = txtDataInicio.Text
-            FuncoesDados.arzDataDoisRelatorio = txtDataFim.Text
+            ' The printed dates come from the last filter run, not from the editors' current text.
+            FuncoesDados.arzDataUmRelatorio = DataInicioFiltro
+            FuncoesDados.arzDataDoisRelatorio = DataFimFiltro
 
             AddHandler Link.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
 
@@ -330,7 +334,7 @@ Public Class FRM_Relatorio_Sangrias
 
             Dim PageHeaderFooter As DevExpress.XtraPrinting.BrickGraphics = Nothing
 
-            Link.PageHeaderFooter = PageHeaderFooter
+            Link.PageHeaderFooter = myPageFooter
             Link.Margins.Bottom = 5
             Link.Margins.Top = 5
             Link.Margins.Left = 5
@@ -356,12 +360,13 @@ Public Class FRM_Relatorio_Sangrias
     End Function
 
     ''' <summary>
-    ''' This runs on every repaint of the form, not only once.
+    ''' This runs on the first repaint of the form only.
     ''' </summary>
     Private Sub FRM_RelatorioDescontos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
 
         Try
             FuncoesDados.LimpaeFoco(txtDataInicio, False)
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioDescontos_Paint
         Catch ex As Exception
         End Try
 
