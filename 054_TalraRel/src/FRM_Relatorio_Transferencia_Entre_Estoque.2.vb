@@ -17,7 +17,8 @@ Partial Public Class FRM_Relatorio_Transferencia_Entre_Estoque
                 Exit Sub
             End If
         Catch ex As Exception
-            ' Export errors end the handler silently.
+            ' Export errors show their message and end the handler.
+            FuncoesDados.MontaMsgBox(ex.Message, 1, Config.paf_nome)
             Exit Sub
         End Try
     End Sub
