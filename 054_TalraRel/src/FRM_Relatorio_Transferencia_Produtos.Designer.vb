@@ -660,7 +660,7 @@ Partial Class FRM_Relatorio_Transferencia_Produtos
         Me.ColQtde.OptionsColumn.AllowGroup = DevExpress.Utils.DefaultBoolean.[True]
         Me.ColQtde.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
         Me.ColQtde.OptionsColumn.ReadOnly = True
-        Me.ColQtde.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Quantidade", "Total: {0:n3}")})
+        Me.ColQtde.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantidade", "Total: {0:n3}")})
         Me.ColQtde.Visible = True
         Me.ColQtde.VisibleIndex = 3
         Me.ColQtde.Width = 72
