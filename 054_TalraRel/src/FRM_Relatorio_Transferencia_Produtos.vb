@@ -287,6 +287,9 @@ Public Class FRM_Relatorio_Transferencia_Produtos
             printableComponentLink1.Landscape = True
             printableComponentLink1.CreateDocument()
             printableComponentLink1.ShowPreviewDialog()
+            RemoveHandler printableComponentLink1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
+            printableComponentLink1.PrintingSystem.Dispose()
+            printableComponentLink1.Dispose()
             PrintRelatorio = True
         Catch ex As Exception
             MontaMsgErro(ex.Message, True)
@@ -299,8 +302,9 @@ Public Class FRM_Relatorio_Transferencia_Produtos
     Private Sub FRM_RelatorioProdutosCancelados_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
 
-            ' This runs on every repaint, so focus goes back to the start date whenever the form
-            ' redraws.
+            ' This runs on the first repaint only, so focus starts on the start date and later
+            ' redraws leave it where it is.
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCancelados_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try
