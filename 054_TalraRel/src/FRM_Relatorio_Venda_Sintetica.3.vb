@@ -28,11 +28,11 @@ Partial Public Class FRM_Relatorio_Venda_Sintetica
 
             If Not FuncoesDados.PreencheComboBox(cbArea, "SELECT Codigo_Area Codigo, Desc_Area Sigla FROM Area_Loja " & _
                               "UNION SELECT null Codigo, '' Sigla FROM Area_Loja " & _
-                              "ORDER BY Desc_Area ", "Sigla", "Codigo") Then Return True
+                              "ORDER BY Desc_Area ", "Sigla", "Codigo") Then Return False
 
             If Not FuncoesDados.PreencheComboBox(cbModelo, "SELECT Id_ModeloLoja Codigo, Descricao Sigla FROM Modelo_Loja " & _
                               "UNION SELECT null Codigo, null Sigla FROM Modelo_Loja " & _
-                              "ORDER BY Descricao ", "Sigla", "Codigo") Then Return True
+                              "ORDER BY Descricao ", "Sigla", "Codigo") Then Return False
 
             PopulaSubgrupo(False)
             Me.Cursor = Cursors.Default
@@ -40,6 +40,8 @@ Partial Public Class FRM_Relatorio_Venda_Sintetica
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "Relatório de Vendas Sinética", False)
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Function
 
