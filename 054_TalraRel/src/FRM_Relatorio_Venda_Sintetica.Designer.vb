@@ -323,7 +323,7 @@ Partial Class FRM_Relatorio_Venda_Sintetica
         Me.GridView2.GroupCount = 1
         Me.GridView2.GroupPanelText = "Arraste colunas para agrupar"
         Me.GridView2.GroupRowHeight = 0
-        Me.GridView2.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "QTDEVENDAPRODUTO", Me.ColunaQuantidade, "{0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "PRECOPRODUTO", Me.ColunaVlrUnitario, "{0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "DESCONTOPRODUTO", Me.ColunaDesconto, "{0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "VLRTOTALPRODUTO", Me.ColunaTotal, "{0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "PERCENTUALVENDAS", Me.ColunaVenda, "{0:n2}")})
+        Me.GridView2.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "QTDEVENDAPRODUTO", Me.ColunaQuantidade, "{0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.None, "PRECOPRODUTO", Me.ColunaVlrUnitario, "{0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "DESCONTOPRODUTO", Me.ColunaDesconto, "{0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "VLRTOTALPRODUTO", Me.ColunaTotal, "{0:n2}"), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "PERCENTUALVENDAS", Me.ColunaVenda, "{0:n2}")})
         Me.GridView2.Name = "GridView2"
         Me.GridView2.OptionsBehavior.AllowIncrementalSearch = True
         Me.GridView2.OptionsBehavior.AutoExpandAllGroups = True
@@ -441,7 +441,7 @@ Partial Class FRM_Relatorio_Venda_Sintetica
         Me.ColunaVlrUnitario.OptionsColumn.AllowMove = False
         Me.ColunaVlrUnitario.OptionsColumn.ReadOnly = True
         Me.ColunaVlrUnitario.OptionsFilter.AllowFilter = False
-        Me.ColunaVlrUnitario.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "PRECOPRODUTO", "{0:n2}")})
+        Me.ColunaVlrUnitario.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.None, "PRECOPRODUTO", "{0:n2}")})
         Me.ColunaVlrUnitario.Visible = True
         Me.ColunaVlrUnitario.VisibleIndex = 3
         Me.ColunaVlrUnitario.Width = 65
