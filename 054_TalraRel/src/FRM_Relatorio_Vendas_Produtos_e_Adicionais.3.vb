@@ -23,7 +23,7 @@ Partial Public Class FRM_Relatorio_Vendas_Produtos_e_Adicionais
 
                 ' Marcado is a constant 0, so DISTINCT still gives one row per group, all
                 ' unmarked. CliqueGrupo writes to this column.
-                If Not FuncoesDados.GridLoadModulo(Config.ConexaoDados, gcGrupo, "SELECT DISTINCT [Grupo], CAST (0 as Bit) as [Marcado] FROM [Estoque] (nolock) WHERE ([Produto Composto] = 0) OR ([Produto Composto] = 1 AND [Processado] = 1) AND [Grupo] <> ''", Config.TemWEB) Then
+                If Not FuncoesDados.GridLoadModulo(Config.ConexaoDados, gcGrupo, "SELECT DISTINCT [Grupo], CAST (0 as Bit) as [Marcado] FROM [Estoque] (nolock) WHERE (([Produto Composto] = 0) OR ([Produto Composto] = 1 AND [Processado] = 1)) AND [Grupo] <> ''", Config.TemWEB) Then
 
                     Return False
 
@@ -133,7 +133,7 @@ Partial Public Class FRM_Relatorio_Vendas_Produtos_e_Adicionais
 
                 ' Marcado is a constant 0, so DISTINCT still gives one row per subgroup, all
                 ' unmarked. For example, items in subgroups A, A and B give two rows.
-                If Not FuncoesDados.GridLoadModulo(Config.ConexaoDados, gcSubgrupo, "SELECT DISTINCT [Subgrupo], CAST (0 as Bit) as [Marcado] FROM [Estoque] (nolock) WHERE ([Produto Composto] = 0) OR ([Produto Composto] = 1 AND [Processado] = 1) AND [Subgrupo] <> ''", Config.TemWEB) Then
+                If Not FuncoesDados.GridLoadModulo(Config.ConexaoDados, gcSubgrupo, "SELECT DISTINCT [Subgrupo], CAST (0 as Bit) as [Marcado] FROM [Estoque] (nolock) WHERE (([Produto Composto] = 0) OR ([Produto Composto] = 1 AND [Processado] = 1)) AND [Subgrupo] <> ''", Config.TemWEB) Then
 
                     Return False
 
