@@ -368,7 +368,10 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
 #End Region
 
     Private Sub FRM_Relatorio_royalties_TalneLix_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        Static FocoInicialFeito As Boolean
         Try
+            If FocoInicialFeito Then Exit Sub
+            FocoInicialFeito = True
             cbMesA.Focus()
         Catch ex As Exception
         End Try
