@@ -21,10 +21,10 @@ Partial Public Class FRM_Relatorios
             CarregaRelatorios()
 
             GridControl1.Focus()
-            ' Skipped on an empty list so the grid gets no focused value when no report is
+            ' Skipped on an empty list so no row is focused when no report is
             ' available.
             If (GridView2.RowCount <> 0) Then
-                GridView2.SetFocusedValue(0)
+                GridView2.FocusedRowHandle = 0
             End If
         Catch ex As Exception
 
