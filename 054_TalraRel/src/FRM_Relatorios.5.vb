@@ -77,6 +77,7 @@ Partial Public Class FRM_Relatorios
 
     Public Function TelaGeradorSped(ByVal PedeSenha As Boolean, ByVal WebS As Boolean) As Boolean
         TelaGeradorSped = False
+        Dim Etapa As Integer = 0
 
         Try
 
@@ -84,6 +85,7 @@ Partial Public Class FRM_Relatorios
                 TelaGeradorSped = False
                 Exit Function
             End If
+            Etapa = 1
 
             If PedeSenha = True Then
                 If TelaPassword(False, "SPED", "Visualizar", True) = False Then
@@ -100,6 +102,7 @@ Partial Public Class FRM_Relatorios
             ' holds at that point.
             If ComCLS.ChecaDireitoAcesso("SPED", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -110,12 +113,16 @@ Partial Public Class FRM_Relatorios
                 TelaGeradorSped = False
                 Exit Function
             End If
+            Etapa = 2
 
             Config.TemWEB = WebS
             If TrocaLojaPadrao() = False Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
                 TelaGeradorSped = False
                 Exit Function
             End If
+            Etapa = 3
 
 
             ' ShowDialog blocks, so the steps below run only once the SPED screen is closed.
@@ -126,17 +133,20 @@ Partial Public Class FRM_Relatorios
                 TelaGeradorSped = False
                 Exit Function
             End If
+            Etapa = 2
 
             If VoltaTemOriginalWEB() = False Then
                 TelaGeradorSped = False
                 Exit Function
             End If
+            Etapa = 1
 
 
             If VoltaUsuarioLogado() = False Then
                 TelaGeradorSped = False
                 Exit Function
             End If
+            Etapa = 0
             ' The result is True only when every step succeeded. The access-denied exit still
             ' returns the False set above.
             TelaGeradorSped = True
@@ -147,6 +157,14 @@ Partial Public Class FRM_Relatorios
             ' On any exception the error is shown and logged, and the function returns False.
             ClasseFuncoesGerais.MontaMsgErro(e.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(e.Message)
+
+            Try
+                If Etapa >= 3 Then TrocaLojaPadrao()
+                If Etapa >= 2 Then VoltaTemOriginalWEB()
+                If Etapa >= 1 Then VoltaUsuarioLogado()
+            Catch ex As Exception
+
+            End Try
 
         End Try
     End Function
