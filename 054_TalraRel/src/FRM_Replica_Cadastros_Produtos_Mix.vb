@@ -106,7 +106,7 @@ Public Class FRM_Replica_Cadastros_Produtos_Mix
         pcGrids.Focus()
 
         If view_modelos Then
-            For i = 0 To grdViewModelos.RowCount - 1
+            For i = 0 To grdViewModelos.DataRowCount - 1
                 ' The row handle is mapped to its data-source index because ticks are stored by
                 ' list position, which stays put when the grid is sorted or grouped.
                 If arraySelectedRows.Item(grdViewModelos.GetDataSourceRowIndex(i)) = True Then
@@ -114,7 +114,7 @@ Public Class FRM_Replica_Cadastros_Produtos_Mix
                 End If
             Next
         Else
-            For i = 0 To grdViewLojas.RowCount - 1
+            For i = 0 To grdViewLojas.DataRowCount - 1
                 If arraySelectedRows.Item(grdViewLojas.GetDataSourceRowIndex(i)) = True Then
                     arraySelecao.Add(Me.grdViewLojas.GetRowCellDisplayText(i, "Código Loja"))
                 End If
@@ -164,6 +164,7 @@ Public Class FRM_Replica_Cadastros_Produtos_Mix
                 Exit Function
             End If
         Catch ex As Exception
+            Finaliza = False
             ComCLS.cErro.GravaLogErro(ex, Me, "Replica Cadastro de Produtos", False)
             MsgBox(ex.Message, MsgBoxStyle.Critical, Paf_nome)
         End Try
