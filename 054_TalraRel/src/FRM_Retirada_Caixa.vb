@@ -492,6 +492,7 @@ Public Class FRM_Retirada_Caixa
         FinalizaRetirada = False
 
         Dim arzConfirma As Boolean = False
+        Dim arzFechado As Boolean = False
 
         Dim Cont As Integer = 0
 
@@ -621,6 +622,7 @@ Public Class FRM_Retirada_Caixa
             MsgBox("Operação realizada !", vbInformation, Config.paf_nome)
 
             ' Closes without asking, since the operator already confirmed.
+            arzFechado = True
             Call FrmClose(False)
 
             Return True
@@ -644,7 +646,9 @@ Public Class FRM_Retirada_Caixa
 
             End If
 
-            Me.Timer2.Enabled = True
+            If Not arzFechado Then
+                Me.Timer2.Enabled = True
+            End If
 
         End Try
 
@@ -757,6 +761,7 @@ Public Class FRM_Retirada_Caixa
 
             ' Enter on the last row finalizes; on earlier rows it only moves on.
             If GridView2.FocusedRowHandle = GridView2.RowCount - 1 Then
+                Call UpdateLinha(False)
                 Call FinalizaRetirada()
             End If
 
