@@ -161,7 +161,7 @@ Public Class FRM_Retorno_Consignado
                     PesquisaPedido(Convert.ToInt32(txtNumeroPedido.Text))
                 End If
                 e.Handled = False
-                LimpaeFoco(txtNumeroPedido, False)
+                If txtNumeroPedido.Enabled Then LimpaeFoco(txtNumeroPedido, False)
                 Exit Sub
             End If
         Catch ex As Exception
@@ -576,6 +576,7 @@ Public Class FRM_Retorno_Consignado
                 '==========================================================================================
                 CodigoPedidoCriado = 0
                 For I = 0 To lstProduto.Items.Count - 1
+                    If Convert.ToDouble(lstProduto.Items(I).SubItems(6).Text) > 0 Then
                     ' This is the same once-only header creation as above, now with the customer's
                     ' address copied from the billed order.
                     If CodigoPedidoCriado = Nothing Then
@@ -616,7 +617,7 @@ Public Class FRM_Retorno_Consignado
                     StrSQL += "," + Formata_Texto_Dados(ClasseFuncoesGerais.ConfigLoja)
                     StrSQL += "," + Formata_Numerico_Dados(lstProduto.Items(I).SubItems(2).Text)
                     StrSQL += "," + Formata_Numerico_Dados(lstProduto.Items(I).SubItems(6).Text)
-                    Dim valor As String = ComCLS.FormataPreco((((FuncoesDados.CDbl2(lstProduto.Items(I).SubItems(9).Text) / FuncoesDados.CDbl2(lstProduto.Items(I).SubItems(4).Text)) * (FuncoesDados.CDbl2(lstProduto.Items(I).SubItems(5).Text)))))
+                    Dim valor As String = ComCLS.FormataPreco((((FuncoesDados.CDbl2(lstProduto.Items(I).SubItems(9).Text) / FuncoesDados.CDbl2(lstProduto.Items(I).SubItems(4).Text)) * (FuncoesDados.CDbl2(lstProduto.Items(I).SubItems(6).Text)))))
                     StrSQL += "," + Formata_Numerico_Dados(valor)
                     StrSQL += "," + Formata_Numerico_Dados(lstProduto.Items(I).SubItems(13).Text)
                     StrSQL += "," + Formata_Texto_Dados(Config.ConfigUsuarioNome)
@@ -627,6 +628,7 @@ Public Class FRM_Retorno_Consignado
 
                     If Not InserirAtualizaRegistro(Config.ConexaoDados, StrSQL, False) Then
                         Exit Function
+                    End If
                     End If
                 Next
                 '=====================================================================================================
@@ -683,10 +685,10 @@ Public Class FRM_Retorno_Consignado
             '=========================================================================================
             '=================== Inativa Consignação do Pedido de Encerramento =======================
             '=========================================================================================
-            If StrSQL <> "" Then
+            If StrSQL.StartsWith("Execute [CONSIGNACAO_RETORNO] ") Then
                 ' Finally runs on every exit from the Try, including the early Return and Exit
-                ' Function statements. It executes whatever StrSQL holds last and always clears
-                ' the form.
+                ' Function statements. It executes StrSQL only when it holds the
+                ' CONSIGNACAO_RETORNO call, and always clears the form.
                 If Not InserirAtualizaRegistro(Config.ConexaoDados, StrSQL, False) Then
                     MsgBox("Falha ao atualizar estado do pedido!", vbInformation, Config.paf_nome)
                 End If
