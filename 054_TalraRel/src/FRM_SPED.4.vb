@@ -394,6 +394,7 @@ Partial Public Class FRM_SPED
             ChecarC405()
         Else
             HabilitarC400()
+            HabilitarC405()
         End If
     End Sub
     ''' <summary>
