@@ -218,7 +218,8 @@ Public Class FRM_SPED_PIS_COFINS
 
             '<Adição de espação quando possuir 'tamanho fixo'>
             If TamanhoFixo Then
-                StringConverteEFD = (Strings.Left(Campo.Trim + Space(Tamanho), Tamanho))
+                StringConverteEFD = "|" + (Strings.Left(Campo.Trim + Space(Tamanho), Tamanho))
+                Exit Function
             End If
             '<Adição de espação quando possuir 'tamanho fixo'>
 
@@ -271,8 +272,9 @@ Public Class FRM_SPED_PIS_COFINS
                     If itemVirgula = False Then
                         NumeroConverteEFD = "|" + (C_dblCampo(0).ToString(auxiliarTam))
                     Else
-                        ' An empty obligatory field is written as zeros of the full width.
-                        NumeroConverteEFD = "|" + C_dblCampo(Replace(C_dblCampo(0).ToString("0." + auxiliarTamDec), ",", "")).ToString(auxiliarTam)
+                        ' An empty obligatory field is written as zeros of the full width, with the decimal comma.
+                        NumeroConverteEFD = C_dblCampo(Replace(C_dblCampo(0).ToString("0." + auxiliarTamDec), ",", "")).ToString(auxiliarTam)
+                        NumeroConverteEFD = ("|" & Strings.Left(NumeroConverteEFD, Len(NumeroConverteEFD) - NumDec) + "," & Strings.Right(NumeroConverteEFD, NumDec))
                     End If
                     Exit Function
                 End If
