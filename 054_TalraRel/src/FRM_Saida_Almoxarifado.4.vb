@@ -252,10 +252,11 @@ Partial Public Class FRM_Saida_Almoxarifado
         If Config.MODO_SISTEMA = ModoSistema.Retaguarda Then Return
         Dim objDesperdicio As New Desperdicio
 
-        ' The id is read from the grid cell. Assigning _idDesperdicio does not write it back to
-        ' the grid.
+        ' The id is read from the grid cell. A new id is written back to the grid, so later
+        ' calls for the same row update that record.
         If String.IsNullOrEmpty(Me.GridView2.GetRowCellDisplayText(index, Me.ColIdDesperdicio)) Then
             _idDesperdicio = Guid.NewGuid().ToString
+            Me.GridView2.SetRowCellValue(index, Me.ColIdDesperdicio, _idDesperdicio)
 
             ' With no provisional operator set, the logged-in user name is stored as the
             ' provisional one and kept in Config for later calls.
