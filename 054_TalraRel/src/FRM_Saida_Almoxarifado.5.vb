@@ -403,9 +403,9 @@ Partial Public Class FRM_Saida_Almoxarifado
             End If
 
 
-            ' Only a value that CDbl2 reads as exactly zero is refused here. The comparison below
+            ' Only a value that CDbl2 reads as zero or less is refused here. The comparison below
             ' handles the upper limit.
-            If CDbl2(txtQtdeTransferencia.Text) = 0 Then
+            If CDbl2(txtQtdeTransferencia.Text) <= 0 Then
                 MsgBox("Quantidade para saída inválida !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtQtdeTransferencia, True)
                 Exit Function
