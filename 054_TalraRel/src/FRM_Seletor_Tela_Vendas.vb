@@ -401,12 +401,11 @@ Public Class FRM_Seletor_Tela_Vendas
                 Dim SetorEscolhido, TExto As Object
                 If m_listaTemp.Count > 0 Then
                     SetorEscolhido = String.Empty
-                    ' A " +" suffix means the screen has sectors. The row text itself is then
-                    ' searched, and PedeSetor makes the sector selector open after FrmVenda is
-                    ' set. Needs a selected row; frmLoad selects the first one whenever the list
-                    ' is not empty.
-                    If telaSeletorVenda AndAlso lstFuncao.SelectedItems(0).SubItems(1).Text.IndexOf(" +") > 0 Then
-                        SetorEscolhido = lstFuncao.SelectedItems(0).SubItems(1).Text
+                    ' A " +" suffix means the screen has sectors. The requested screen's text with
+                    ' the suffix is then searched, and PedeSetor makes the sector selector open
+                    ' after FrmVenda is set.
+                    If telaSeletorVenda AndAlso ProcuraTextoLista(Tela & " +") Then
+                        SetorEscolhido = Tela & " +"
                         PedeSetor = True
                     End If
                     TExto = IIf(SetorEscolhido <> String.Empty, SetorEscolhido, Tela)
@@ -810,7 +809,9 @@ Final:
         seletorSetor.frmOwner = Me.Owner
         seletorSetor.PedeSetor = Me.PedeSetor
         seletorSetor.ShowDialog()
-        Return seletorSetor.frmFim
+        Dim fimSetor As Boolean = seletorSetor.frmFim
+        seletorSetor.Dispose()
+        Return fimSetor
     End Function
 
     ''' <summary>
@@ -1056,8 +1057,8 @@ Final:
 
     ''' <summary>
     ''' Exact, case-insensitive match on the function column, suffix included. "Mesa" does not find
-    ''' a row shown as "Mesa +", which is why the selected row text is searched when it carries the
-    ''' suffix.
+    ''' a row shown as "Mesa +", which is why the suffixed text is searched for a screen that has
+    ''' sectors.
     ''' </summary>
     Private Function ProcuraTextoLista(ByVal Texto As String) As Boolean
         ProcuraTextoLista = False
@@ -1287,7 +1288,7 @@ Final:
             CON.OpenTransection = False
             CON.AbreConexao()
             ' Constraints are switched off on CON for the copy and switched on again after the
-            ' loop or when it throws.
+            ' loop, when a table copy fails or when it throws.
             FuncoesDados.ComCLS.HabilitarDesabilitarConstraintTabela(False, CON)
             Try
                 '
@@ -1335,11 +1336,13 @@ Final:
                     ' Lojas. Other tables are also limited to ConfigLoja.
                     If (FuncoesDados.ComCLS.Retorno1 = "" Or UCase(result.Tables(0).Rows(k)("Tabela")) = "CLIENTES" Or UCase(result.Tables(0).Rows(k)("Tabela")) = "PROMOÇÕES") Then
                         If Not FuncoesDados.ComCLS.tabelaCopia(CStr(result.Tables(0).Rows(k)("Tabela")), source, ultimaatualizacao, banco, "", Destino, CON, WHEREFiltro) Then
+                            FuncoesDados.ComCLS.HabilitarDesabilitarConstraintTabela(True, CON)
                             copy = False
                             Return copy
                         End If
                     Else
                         If Not FuncoesDados.ComCLS.tabelaCopia(CStr(result.Tables(0).Rows(k)("Tabela")), source, ultimaatualizacao, banco, " WHERE [" + FuncoesDados.ComCLS.Retorno1 + "] = " + Util.Numero.banco(ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja, False), Destino, CON, WHEREFiltro) Then
+                            FuncoesDados.ComCLS.HabilitarDesabilitarConstraintTabela(True, CON)
                             copy = False
                             Return copy
                         End If
@@ -1357,6 +1360,8 @@ Final:
                 FuncoesDados.ComCLS.HabilitarDesabilitarConstraintTabela(True, CON)
             Catch ex As Exception
                 FuncoesDados.ComCLS.HabilitarDesabilitarConstraintTabela(True, CON)
+                copy = False
+                Return copy
             Finally
                 CON = Nothing
             End Try
