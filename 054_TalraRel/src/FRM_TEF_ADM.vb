@@ -55,7 +55,7 @@ Public Class FRM_TEF_ADM
 
             Dim SqlDados_SELECT As SqlCommand
             Dim rs As SqlDataReader
-            Dim conexaoDadosSqlComposicao As New SqlClient.SqlConnection(Config.ConexaoDados)
+            Using conexaoDadosSqlComposicao As New SqlClient.SqlConnection(Config.ConexaoDados)
 
             SqlDados_SELECT = New SqlCommand("SELECT * FROM [Tef Funções ADM] ORDER BY [Código Função]", conexaoDadosSqlComposicao)
 
@@ -73,6 +73,8 @@ Public Class FRM_TEF_ADM
                     Exit Function
                 End If
             Loop
+            rs.Close()
+            End Using
 
             'marcar linha inicial 
             Try
@@ -204,7 +206,7 @@ Public Class FRM_TEF_ADM
 
                                 ' The transaction is confirmed even when printing fails. The
                                 ' failure branch only reports non-confirmation first. The same
-                                ' order holds for cancellation and the sales summary.
+                                ' order holds for the sales summary.
                                 cnf = "000000"
                                 'CONFIRMATRANSACAO
                                 ConfirmaCartaoCredito(cnf)
@@ -261,11 +263,6 @@ Public Class FRM_TEF_ADM
                             Else
                                 'IMPRESSAO NAO CONFIRMADO
                                 FuncoesDados.UsarTEF.Nao_Confirma_TEF("Dedicado", "CRÉDITO", NSU)
-
-                                'CONFIRMATRANSACAO
-                                ConfirmaCartaoCredito(NSU)
-                                'FINALIZATRANSACAO
-                                FinalizaTransacao()
                             End If
                         End If
                     End If
