@@ -106,8 +106,8 @@ Public Class FRM_Teclado_Input_Padrao
 
         Finally
 
-            ' Finally also runs after Exit Sub, so polling resumes on every path.
-            Timer1.Enabled = True
+            ' Finally also runs after Exit Sub, so polling resumes on every path while the pad is shown.
+            Timer1.Enabled = Me.Visible
 
         End Try
 
@@ -141,6 +141,7 @@ Public Class FRM_Teclado_Input_Padrao
 
 
                     VariavelInputPadrao = ControleTeclado1.ExibeValor
+                    ControleTeclado1.CleanRetorno()
 
                     CloseFRM()
 
@@ -179,6 +180,17 @@ Public Class FRM_Teclado_Input_Padrao
     Private Sub CloseFRM()
         Try
             Me.Hide()
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub FRM_Teclado_Input_Padrao_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        Try
+            If Me.Visible Then
+                VariavelInputPadrao = Nothing
+                Timer1.Enabled = True
+            End If
         Catch ex As Exception
 
         End Try
