@@ -120,7 +120,7 @@ Partial Public Class FRM_Transferencia_Estoques
 
                         End If
 
-                        If CDblMister(txtQtdeOrigem.Text) = 0 Then
+                        If CDblMister(txtQtdeOrigem.Text) <= 0 Then
 
 
                             MontaMsgBox("Sem estoque na origem para transferência !", 2, paf_nome)
