@@ -195,8 +195,8 @@ Partial Public Class FRM_Transferencia_Estoques_Lojas
                 Exit Function
             End If
 
-            ' Codes are compared as text.
-            If txtLojaOrigem.Text = txtLojaDestino.Text Then
+            ' Codes are compared as numbers.
+            If CDblMister(txtLojaOrigem.Text) = CDblMister(txtLojaDestino.Text) Then
                 MontaMsgBox("Transferência inválida, a loja de destino não pode ser igual a loja de origem!", 2, Config.paf_nome)
                 txtLojaDestino.Focus()
                 Exit Function
@@ -242,8 +242,8 @@ Partial Public Class FRM_Transferencia_Estoques_Lojas
                 Exit Function
             End If
 
-            ' Zero is rejected here. CDblMister also yields this value for text it reads as zero.
-            If CDblMister(txtQtdeTransferencia.Text) = 0 Then
+            ' Zero and negative values are rejected here. CDblMister also yields zero for text it reads as zero.
+            If CDblMister(txtQtdeTransferencia.Text) <= 0 Then
                 MontaMsgBox("Quantidade para transferência inválida!", 2, Config.paf_nome)
                 LimpaeFoco(txtQtdeTransferencia, True)
                 Exit Function
