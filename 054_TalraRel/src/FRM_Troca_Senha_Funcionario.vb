@@ -246,18 +246,19 @@ Public Class FRM_Troca_Senha_Funcionario
             End If
             If ComSEG.CriptografaSelleRio(Trim(ComCLS.Retorno1), False) <> txtSenhaAtual.Text Then
                 MsgBox("Senha atual incorreta !", MsgBoxStyle.Exclamation, Config.paf_nome)
-                LimpaeFoco(txtNovaSenha, True)
+                LimpaeFoco(txtSenhaAtual, True)
                 Exit Function
             End If
 
             ''Pedindo confirmação da nova senha
-            Dim frm As New FRM_Troca_Senha_Funcionario_Confirmacao
-            frm.CodigoFuncionario = Me.CodigoFuncionario
-            frm.NovaSenha = txtNovaSenha.Text
-            frm.SenhaAlteradaOK = False
-            frm.ShowDialog()
+            Using frm As New FRM_Troca_Senha_Funcionario_Confirmacao
+                frm.CodigoFuncionario = Me.CodigoFuncionario
+                frm.NovaSenha = txtNovaSenha.Text
+                frm.SenhaAlteradaOK = False
+                frm.ShowDialog()
 
-            If Not frm.SenhaAlteradaOK Then Exit Function
+                If Not frm.SenhaAlteradaOK Then Exit Function
+            End Using
             Me.Close()
             Me.SenhaAlteradaOk = True
 
