@@ -44,6 +44,7 @@ Partial Public Class FRM_Vendas_Balcao
             Application.DoEvents()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -85,6 +86,7 @@ Partial Public Class FRM_Vendas_Balcao
             TelaVisualizaCupons(Tela, True)
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             LimpaeFoco(Me.txtInputDado, False)
         End Try
@@ -393,6 +395,7 @@ Partial Public Class FRM_Vendas_Balcao
         Try
             VendeItemPendente(False, False)
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
