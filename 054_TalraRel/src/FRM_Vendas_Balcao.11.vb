@@ -88,7 +88,7 @@ Partial Public Class FRM_Vendas_Balcao
             RstBuscaPendente = ComCLS.RetornaDataSet(Config.ConexaoDados, "Execute Balcao_Pendente_Seleciona_Produtos " & FuncoesDados.crtNumero(ComCLS.CupomTelaBalcao) & "," & crtNumero(ClasseFuncoesGerais.ConfigLoja), False, True)
             If RstBuscaPendente.Tables(0).Rows.Count > 0 Then
                 ' The supporter-club associate is looked up once, from the first row's CPF only.
-                If ComCLS.VerificarSocioTorcedor() Then
+                If ComCLS.VerificarSocioTorcedor() AndAlso Not IsDBNull(RstBuscaPendente.Tables(0).Rows(0)("cpfSocioTorcedor")) Then
                     ComCLS.SocioTorcedor.AssociadoAtual = ComCLS.SocioTorcedor.EncontrarAssociado(Convert.ToInt64(RstBuscaPendente.Tables(0).Rows(0)("cpfSocioTorcedor")))
                 End If
             End If
