@@ -190,14 +190,16 @@ Partial Public Class FRM_Vendas_Balcao
                 Return False
             End If
             ' The combo discount must be computed first, because its ValorCombos total is passed
-            ' into the totals calculation. If comboDesconto is Nothing, the access throws and the
-            ' function returns False.
+            ' into the totals calculation. If comboDesconto is Nothing, the access throws, the
+            ' error is shown and logged, and the function returns False.
             CalculaDescontoCombo(comboDesconto, lstProduto, ,, , , lblDesconto, txtDesconto, txtTotal.Text, GuidVendaGravar)
             If PropertyCalculaNumero(arzMesa, txtSubtotal, txtServico, txtDesconto, txtTotal, txtContadorInteiros, ComCLS.FrmVenda, txtTaxaEntrega, 0, comboDesconto.Resumo.ValorCombos, , , , ComCLS.DescontoTrocaFidelidade) = False Then
                 Return False
             End If
             Return True
         Catch ex As Exception
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Function
 
@@ -219,7 +221,8 @@ Partial Public Class FRM_Vendas_Balcao
             Return True
 
         Catch ex As Exception
-
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
 
     End Function
