@@ -254,7 +254,7 @@ Partial Public Class FRM_Vendas_Balcao
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
 
         End Try
 
@@ -297,7 +297,7 @@ Partial Public Class FRM_Vendas_Balcao
             ' The header labels are placed left to right, each Left taken from the previous
             ' label's Left plus Width. Changing one width moves every label after it, so the order
             ' of these lines matters.
-            lblColQtd.Left = lblColQtd.Width + lblProduto.Width
+            lblColQtd.Left = lblProduto.Left + lblProduto.Width
             lblPreco.Left = lblColQtd.Left + lblColQtd.Width
             lblValor.Left = lblPreco.Left + lblPreco.Width
             lblItem.Left = lblValor.Left + lblValor.Width
