@@ -82,7 +82,8 @@ Partial Public Class FRM_Vendas_Balcao
             TelaGeradorSintegra(True, Config.TemWEB)
             LimpaeFoco(txtInputDado, False)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            LimpaeFoco(txtInputDado, False)
         End Try
     End Sub
 
@@ -539,7 +540,7 @@ Partial Public Class FRM_Vendas_Balcao
     ''' </summary>
     Private Function ItemQuantidadeLast() As String
         Dim cont As Integer
-        ComCLS.EmBranco(ItemNomeLast)
+        ItemQuantidadeLast = ""
         Try
             For cont = lstProduto.Items.Count - 1 To 0 Step -1
                 If Not GetLstTexto(lstProduto, cont, 6) = "" And Not GetLstImage(lstProduto, cont) = 3 Then
