@@ -26,6 +26,8 @@ Partial Public Class FRM_Vendas_Balcao
             ' only once the viewer call has completed.
             LimpaeFoco(txtInputDado, False)
         Catch ex As Exception
+            MsgBox(ex.Message)
+            LimpaeFoco(txtInputDado, False)
         End Try
 
     End Sub
