@@ -391,7 +391,8 @@ Partial Public Class FRM_Vendas_Balcao
 
 
         Catch ex As Exception
-
+            ' The error is shown; the screen still opens with the menus set up to this point.
+            MsgBox(ex.Message)
         End Try
     End Sub
 
