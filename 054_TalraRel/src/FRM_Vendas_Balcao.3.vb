@@ -154,11 +154,11 @@ Partial Public Class FRM_Vendas_Balcao
                         'CANCELA CUPOM FISCAL
                         If Not UsarECF.CancelaCupomECF(Config.Config_Perifericos_Modelo_ECF, ComCLS.comTempECF, Config.ConexaoDadosLocal, Config.Config_Perifericos_Serie_ECF, Config.Config_Perifericos_Numero_ECF, Config.Config_Data_Movimento_ECF, Config.CaixaNumero, ClasseFuncoesGerais.ConfigLoja, Config.ConfigEstado, ClienteEcfNfe.CPF, ClienteEcfNfe.Nome, GuidVendaGravar.ToString) Then
                             ' Answering Yes accepts the failed cancel and returns at once, so no
-                            ' manual-launch ticket is printed. Answering No goes on to the block
-                            ' below.
+                            ' manual-launch ticket is printed. Answering No keeps the sale.
                             If MsgBox("Não foi possível cancelar o cupom na ECF." & vbCrLf & vbCrLf & "Deseja mesmo cancelar a venda ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Config.paf_nome) = MsgBoxResult.Yes Then
                                 Return True
                             End If
+                            Return False
 
                         End If
 
