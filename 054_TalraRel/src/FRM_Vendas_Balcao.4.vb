@@ -303,7 +303,7 @@ ExecutaInsert:
 
                             ' When the limit is exceeded, the item is not sold, and the screen
                             ' returns to quantity entry with the quantity cleared.
-                            If CDbl(ArmazenaQuantidade) > CDbl(ArmazenaQtdeMaxima) Then
+                            If soma > CDbl(ArmazenaQtdeMaxima) Then
                                 msg = " AVISO " & vbCrLf & vbCrLf
                                 msg &= " Quantidade lançada supera a quantidade máxima permitida." & vbCrLf & vbCrLf
 
@@ -477,9 +477,10 @@ VendeItem:
                     LimpaeFoco(txtInputDado, True)
 
                 Case "Transferir para Mesa...", "Transferir para Cartão...", "Nº Pessoas", "Troco Extra", "Nº Cupom Pendente", "Sangria", "Quantidade Produtos"
-                    ' In offline mode, Esc does not leave these states.
+                    ' In offline mode, Esc reports that the function is unavailable and returns to "Código".
                     If ComCLS.TerminalOffLine Then
                         MsgBox("Função não disponível em modo off-line!", MsgBoxStyle.Information, Config.paf_nome)
+                        MudaStatusDigitacao(lblOperacoes, txtInputDado, "Código", 14)
                         Exit Sub
                     End If
 
