@@ -132,8 +132,8 @@ Partial Public Class FRM_Vendas_Balcao
             Dim Unidade As String = ComCLS.Retorno19
 
             Dim ExibeAdicional As Boolean = CBool(ComCLS.Retorno20)
-            Dim NaoVenderAdicional As Boolean = CBool(ComCLS.Retorno21)
-            Dim ExibeAdicionalCascata As Boolean = CBool(ComCLS.Retorno22)
+            Dim NaoVenderAdicional As Boolean = CBool(ComCLS.Retorno22)
+            Dim ExibeAdicionalCascata As Boolean = CBool(ComCLS.Retorno21)
 
             Dim VerificaDescontoProduto As Boolean = IIf(FuncoesDados.CDbl2(ComCLS.Retorno23) > 0, True, False)
 
