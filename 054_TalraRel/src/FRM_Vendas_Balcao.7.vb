@@ -146,11 +146,11 @@ Partial Class FRM_Vendas_Balcao
 
                     ArmazenaCodigo = txtInputDado.Text
 
-                    ' An empty quantity defaults to 1 and goes straight to the sale. The
-                    ' maximum-quantity check below runs only when a quantity was already typed.
+                    ' An empty quantity defaults to 1. The maximum-quantity check below runs
+                    ' for the default quantity as well as for a typed one.
                     If ArmazenaQuantidade = "" Then
                         ArmazenaQuantidade = "1"
-                    Else
+                    End If
 
                         Campos = ""
                         Mensagem = ""
@@ -192,8 +192,6 @@ Partial Class FRM_Vendas_Balcao
                                 End If
                             End If
                         End If
-
-                    End If
 
                     If Not VendeItemProduto(True, True, False, 0, False, "", "", Nothing) Then
                         AnalisaTeclaAtalho = False
@@ -257,7 +255,9 @@ Partial Class FRM_Vendas_Balcao
 
             ' The picture is cleared first so a failed lookup does not leave the previous
             ' product's image showing.
+            Dim imagemAnterior As Drawing.Image = PctProduto.Image
             PctProduto.Image = Nothing
+            If imagemAnterior IsNot Nothing Then imagemAnterior.Dispose()
 
             If txtInputDado.Text = "" Then
                 SelecionaProdutoDigitado = False
