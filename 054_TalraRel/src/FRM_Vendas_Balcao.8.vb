@@ -36,6 +36,8 @@ Partial Public Class FRM_Vendas_Balcao
             GavetaDinheito()
             ControleGaveta()
         Catch ex As Exception
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Sub
 #End Region
@@ -302,6 +304,10 @@ Partial Public Class FRM_Vendas_Balcao
             LimpaeFoco(txtInputDado)
 
         Catch ex As Exception
+            If ModoContingencia = True Then
+                ComCLS.UsandoECF = True
+            End If
+            Show()
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
 
@@ -550,6 +556,7 @@ Partial Public Class FRM_Vendas_Balcao
             ' The fiscal menu comes back only outside terminal_caixa mode.
             If cboMenuPaf IsNot Nothing And Configuracoes.Config.MODO_SISTEMA <> Configuracoes.ModoSistema.terminal_caixa Then
                 cboMenuPaf.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
+                cboMenuPaf.Enabled = True
             End If
             cboMenuCaixa.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
 
