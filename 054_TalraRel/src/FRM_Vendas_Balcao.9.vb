@@ -196,6 +196,10 @@ Partial Public Class FRM_Vendas_Balcao
                         Kill(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\" & "intpos." & UsarTEF.Terminal_TEF)
                     End If
                     UsarTEF.Nao_Confirma_TEF(TipoTef, "", "")
+                    UsarTEF.Limpa_Arquivos_TEF(TipoTef)
+                    Desbloqueia()
+                    txtInputDado.Focus()
+                    Exit Function
                 End If
                 System.Threading.Thread.Sleep(500)
                 UsarTEF.Confirma_TEF(True, TipoTef, "", "")
@@ -292,6 +296,10 @@ Partial Public Class FRM_Vendas_Balcao
                             focoAplicativo("DraveDex")
                             MsgBox(UsarTEF.Resposta_Negativa_TEF, vbInformation, "TEF")
                         End If
+                        UsarTEF.Limpa_Arquivos_TEF(TipoTef)
+                        Desbloqueia()
+                        LimpaeFoco(txtInputDado, False)
+                        Exit Function
                     Else
                         Pular = True
                     End If
