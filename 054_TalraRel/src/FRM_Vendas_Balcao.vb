@@ -136,6 +136,11 @@ Partial Public Class FRM_Vendas_Balcao
                 Exit Sub
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
+            AllowClose = True
+            ComCLS.FrmVenda = Nothing
+            Me.Timer1.Enabled = False
+            Me.Close()
             Exit Sub
         End Try
 
@@ -200,8 +205,9 @@ Partial Public Class FRM_Vendas_Balcao
         Try
             ' ShowDialog blocks until the dialog closes. Any exception is discarded, so a failure
             ' here never reaches the caller.
-            Dim frm As New Frm_Balcao_Touch_Evita_Erro
-            frm.ShowDialog()
+            Using frm As New Frm_Balcao_Touch_Evita_Erro
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
 
         End Try
