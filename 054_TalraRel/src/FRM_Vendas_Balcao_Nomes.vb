@@ -155,6 +155,7 @@ Public Class FRM_Vendas_Balcao_Nomes
         GradePreenche = False
         Try
             If GridControlPedido = True Then
+                GridControl2.DataSource = Nothing
                 If Not CarregaGridTotalLocal(Config.ConexaoDados, GridControl1, "Execute Balcao_Pendente_Carrega_Grade") Then
                     Return False
                 End If
