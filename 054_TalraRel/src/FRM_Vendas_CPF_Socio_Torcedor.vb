@@ -131,7 +131,7 @@ Public Class FRM_Vendas_CPF_Socio_Torcedor
 #Region "Eventos botões Touchs"
 #Region "transfere teclas 0 a 9"
     Private Sub Transfere_Touch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn9_Touch.Click, btn8_Touch.Click, btn7_Touch.Click, btn6_Touch.Click, btn5_Touch.Click, btn4_Touch.Click, btn3_Touch.Click, btn2_Touch.Click, btn1_Touch.Click, btn0_Touch.Click
-        If txtCPF.Text.Length <= 11 Then
+        If txtCPF.Text.Length < 11 Then
             ' The pressed button's caption is its digit, read late-bound from sender.
             txtCPF.Text = txtCPF.Text & sender.Text
         End If
