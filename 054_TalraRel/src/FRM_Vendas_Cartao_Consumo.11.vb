@@ -278,11 +278,11 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             If complemento = "" Then
                 complemento = "0" 'REFEITORIO1.00.12
             End If
-            ' In a no-service close only the consumption difference minus the discount is settled,
-            ' and the subtotal is left out. With the difference 5,00 and the discount 10,00 the
-            ' result is -5,00. In a normal close with a subtotal of 100,00 the result is 95,00.
+            ' In a no-service close the consumption difference plus the subtotal minus the
+            ' discount is settled, as in a normal close. With a subtotal of 100,00 and the discount
+            ' 5,00 the result is 95,00.
             If ArmazenaNoTaxa10 Then
-                ValorFechado = Convert.ToDecimal(complemento) - Convert.ToDecimal(txtDesconto.Text) 'REFEITORIO1.00.12
+                ValorFechado = Convert.ToDecimal(complemento) + Convert.ToDecimal(txtSubtotal.Text) - Convert.ToDecimal(txtDesconto.Text) 'REFEITORIO1.00.12
             Else
 
 
@@ -463,7 +463,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
