@@ -89,7 +89,7 @@ Finaliza:
             End If
 
         Catch exc As Exception
-
+            MsgBox(exc.Message)
         End Try
 
     End Sub
