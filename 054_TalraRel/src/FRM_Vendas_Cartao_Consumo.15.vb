@@ -93,10 +93,12 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                 If Config.MODO_SISTEMA = ModoSistema.MENU_DIGITAL Or Config.MODO_SISTEMA = ModoSistema.SELF_ORDER _
                     Or ComCLS.ImprimirRelatoriosNaImpressoraCaixa() = True Then
 
-                    ' The printer-report path shows the alert on success, but a failed print here
-                    ' still leads to Return True.
+                    ' The printer-report path shows the alert on success, and a failed print here
+                    ' returns False.
                     If ComCLS.RelatorioGerencialImprime(Config.ConexaoDados, ComCLS.TextoCaixaECF, "C:\ms\misterchefnet\misterchefnet.ini") Then
                         frmAlerta()
+                    Else
+                        Return False
                     End If
 
                 Else
@@ -283,7 +285,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
     Private Sub btnMenuTEFADMGP_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuTEFADMGP.ItemClick
         Try
             ' "OUTROS" selects the GP file-exchange flow. Any other configured TEF goes through
-            ' the DLL. Exceptions here are swallowed without a message.
+            ' the DLL. Exceptions here are shown to the operator.
             If Config.ConfiguracaoTefDll.NomeTef.ToUpper() = "OUTROS" Then
                 MenuTEFADM("GPDiscado")
 
@@ -291,6 +293,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                 ProcessarTefViaDll(GuidVendaGravar, Me, "", "")
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -346,9 +349,14 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 Rotina:
             If UsarTEF.Verifica_GP_Ativo(TipoTef) = False Then
                 ' Repeats the GP check until it reports active. For SiTef or IntegradorTEF-IP.exe
-                ' a failed check is ignored and the cancellation goes ahead. Otherwise there is no
-                ' pause and no retry limit, so this keeps polling until the GP answers.
-                If InStr(UCase(UsarTEF.Aplicativo_TEF), "SITEF") = 0 And InStr(UCase(UsarTEF.Aplicativo_TEF), "INTEGRADORTEF-IP.EXE") = 0 Then GoTo Rotina
+                ' a failed check is ignored and the cancellation goes ahead. Otherwise the operator
+                ' is asked whether to check again or to abandon the cancellation.
+                If InStr(UCase(UsarTEF.Aplicativo_TEF), "SITEF") = 0 And InStr(UCase(UsarTEF.Aplicativo_TEF), "INTEGRADORTEF-IP.EXE") = 0 Then
+                    If MsgBox("Gerenciador padrão não está ativo. Deseja tentar novamente ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "TEF") = MsgBoxResult.Yes Then GoTo Rotina
+                    Desbloqueia()
+                    txtInputDado.Focus()
+                    Exit Function
+                End If
             End If
 
             If UsarTEF.Funcao_Cancela_TEF(Cancela_Cupom_Valor, Cancela_Cupom_COO, Cancela_Cupom_ADM, Cancela_Cupom_NSU, Cancela_Cupom_Data, Cancela_Cupom_Hora, TipoTef) = False Then
@@ -378,13 +386,17 @@ Rotina:
                 UsarTEF.CaminhoTEF(TipoTef)
 
                 ' If the ADM receipt fails to print on the ECF, the intpos response file is
-                ' deleted and a non-confirmation is sent. Confirma_TEF still runs after the 500 ms
-                ' pause either way.
+                ' deleted, a non-confirmation is sent and the cancellation ends without
+                ' Confirma_TEF.
                 If UsarECF.ImprimeTEFADMECF(Config.Config_Perifericos_Modelo_ECF, UsarTEF.Config_Caminho_TEF + UsarTEF.Config_TEF_RESP + "\intpos." & UsarTEF.Terminal_TEF, UsarTEF.Config_Vias_TEF, Config.CaixaNumero, ComCLS.comTempECF, Config.ConexaoDadosLocal, Config.Config_Perifericos_Serie_ECF, Config.Config_Data_Movimento_ECF, ConfigLoja, Config.Config_Perifericos_Numero_ECF, True) = False Then
                     If System.IO.File.Exists(UsarTEF.Config_Caminho_TEF + UsarTEF.Config_TEF_RESP + "\intpos." & UsarTEF.Terminal_TEF) = True Then
                         Kill(UsarTEF.Config_Caminho_TEF + UsarTEF.Config_TEF_RESP + "\intpos." & UsarTEF.Terminal_TEF)
                     End If
                     UsarTEF.Nao_Confirma_TEF(TipoTef, "", "")
+                    UsarTEF.Limpa_Arquivos_TEF(TipoTef)
+                    Desbloqueia()
+                    txtInputDado.Focus()
+                    Exit Function
                 End If
                 Threading.Thread.Sleep(500)
                 UsarTEF.Confirma_TEF(True, TipoTef, "", "")
