@@ -43,6 +43,8 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             ' operation. The wait is skipped entirely when the configured TEF application name
             ' contains "SITEF" or "INTEGRADORTEF-IP.EXE", compared in upper case.
             Do While UsarTEF.Verifica_GP_Ativo(TipoTef) = False AndAlso (InStr(UCase(UsarTEF.Aplicativo_TEF), "SITEF") = 0 And InStr(UCase(UsarTEF.Aplicativo_TEF), "INTEGRADORTEF-IP.EXE") = 0)
+                Application.DoEvents()
+                System.Threading.Thread.Sleep(100)
             Loop
 
             If UsarTEF.Funcao_ADM_TEF(TipoTef) = False Then
