@@ -517,7 +517,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
         'Tela Reduzida?
         If ComCLS.FrmVenda.IndexOf(" ") > 0 Then
-            recuperaNomeTela = ComCLS.FrmVenda.Substring(0, ComCLS.FrmVenda.IndexOf(" "))
+            recuperaNomeTela = ComCLS.FrmVenda.Substring(0, ComCLS.FrmVenda.IndexOf(" ")).ToUpper
         Else
             recuperaNomeTela = tela.ToUpper
         End If
