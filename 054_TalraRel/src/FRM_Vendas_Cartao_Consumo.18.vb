@@ -71,7 +71,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             Me.Hide()
             Me.Close()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub btnMenuTelaEntrega_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuTelaEntrega.ItemClick
@@ -630,6 +630,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                 ControleGaveta()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
