@@ -8,9 +8,11 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
     Private Sub btnMenuProdutosEspeciais_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuProdutosEspeciais.ItemClick
         Try
-            ' Any error from EscolheComplemento is ignored without a message.
+            ' Any error from EscolheComplemento is shown in a message box.
             EscolheComplemento(0, 0, 0, "", ArmazenaQuantidade)
         Catch ex As Exception
+            ClasseFuncoesGerais.KeyBloqueado(False)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -76,9 +78,9 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
         Try
             Dim iCount As Integer = 0
             For iCount = lstProduto.Items.Count - 1 To 0 Step -1
-                ' And binds tighter than Or, so a product row always matches; SemADD and the
-                ' image-3 test filter only add-on rows.
-                If YesUmProduto(iCount) Or YesUmComplemento(iCount) And Not SemADD And GetLstImage(lstProduto, iCount) <> 3 Then
+                ' SemADD filters only add-on rows; the image-3 test applies to product and
+                ' add-on rows alike.
+                If (YesUmProduto(iCount) Or (YesUmComplemento(iCount) And Not SemADD)) And GetLstImage(lstProduto, iCount) <> 3 Then
                     ItemCodigoLast = GetLstTexto(lstProduto, iCount, 0)
                     If EmQTDE Then
                         ArmazenaQuantidade = GetLstTexto(lstProduto, iCount, 2)
@@ -556,6 +558,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             FuncoesDados.TelaMsgPontoProducao(txtMesaValue, atendente, Config.CaixaNumero)
 
         Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
         Finally
             btnMenuMsgPontoProducao.ShortCut = Shortcut.CtrlI
             FuncoesDados.LimpaeFoco(txtInputDado, False)
