@@ -36,7 +36,8 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                 FuncoesDados.LimpaeFoco(txtInputDado, False)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, Config.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            FuncoesDados.LimpaeFoco(txtInputDado, False)
         End Try
     End Sub
 #End Region
