@@ -49,6 +49,13 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                 Exit Sub
             End If
         Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
+            Me.AllowClose = True
+            FuncoesDados.ComCLS.FrmVenda = Nothing
+            Me.Timer1.Enabled = False
+            FuncoesDados.EncerraTelaVendas = True
+
+            Me.Close()
         End Try
 
     End Sub
