@@ -298,6 +298,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             End If
             Exit Sub
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
