@@ -346,7 +346,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                     Exit Function
                 ElseIf Not Fechamento Then
                     If trataHappyHour Then
-                        TrataItensHappyHour()
+                        If Not TrataItensHappyHour() Then Exit Function
                     End If
 
                     If Not Config.Config_Vendas_Pedir_Atendente Then
@@ -495,7 +495,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             AnalisaF8()
 
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
         End Try
     End Sub
 
