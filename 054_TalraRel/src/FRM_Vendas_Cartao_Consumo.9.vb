@@ -102,7 +102,6 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
             coluna_Imposto = ComCLS.Retorno1
             coluna_Tributo = ComCLS.Retorno2
-            usar_Cobrar_Servico = CBool2(ComCLS.Retorno3)
             coluna_Funcao_Azul = CBool2(ComCLS.Retorno4)
             coluna_Quantidade_Estoque = ComCLS.Retorno5
             coluna_Produto_Composto = CBool2(ComCLS.Retorno6)
@@ -378,7 +377,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
             If ComCLS.RetornaConsulta(dsTemp, ClassesDraveDex.Configuracoes.Config.ConexaoDados, "Select GuidAdicional from movimentação where mesa =" & mesaConsulta & " and  [Código Produto] =" & CodigoAdicional.ToString(), False, True) = True Then
                 If dsTemp.Tables(0).Rows.Count > 0 Then
-                    guidAdicionalItemVenda = Convert.ToString(dsTemp.Tables(0).Rows(0).Item("GuidAdicional"))
+                    GuidAdicional = Convert.ToString(dsTemp.Tables(0).Rows(0).Item("GuidAdicional"))
                 Else
                     GuidAdicional = Guid.NewGuid().ToString()
                 End If
@@ -530,12 +529,14 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                             ' The bonus is recorded with the main item's quantity and with its
                             ' discount as a string. Its parent product code is passed where the
                             ' main item passes the delivery message.
-                            ComCLS.VendeProdutoMovimento(ClassesDraveDex.Configuracoes.Config.ConexaoDados, False, txtMesa.Text, IIf(String.IsNullOrEmpty(ArmazenaAtendente), ConfigUsuarioCodigo, ArmazenaAtendente),
+                            If ComCLS.VendeProdutoMovimento(ClassesDraveDex.Configuracoes.Config.ConexaoDados, False, txtMesa.Text, IIf(String.IsNullOrEmpty(ArmazenaAtendente), ConfigUsuarioCodigo, ArmazenaAtendente),
                                              produtoHappyHour.CodProdutoHappyHour, ArmazenaQuantidade, precoVenda, ArmazenaEntregarNaMesa, coluna_STATUS, ArmazenaObservacao, ConfigPeriodo, "", "", ArmazenaNomeCliente, "", ConfigUsuarioNome, ClassesDraveDex.Configuracoes.Config.TerminalNumero,
                                              ArmazenaUmTerco, proximaSequenciaItem, "", ArmazenaPromotor, "", ArmazenaImpressoFiscal, ArmazenaSerieFiscal, ArmazenaCodigoCliente, "", "", precoDescontoVenda.ToString(), False, "", coluna_Estoque_OnLine, ArmazenaTablita,
                                             ConfigLoja, False, IIf(String.IsNullOrWhiteSpace(ArmazenaLojaCliente), ComCLS.ConfigUsuarioLoja, ArmazenaLojaCliente),
                                             ComCLS.UsandoECF, False, Config_Data_Movimento_ECF, True, Config_Cartao_Happy_Hour, Config_Vendas_Cobrar_Servico, ItemEspecial, CodigoAdicional,
-                                             False, ClienteEcfNfe.CPF, ClienteEcfNfe.Nome, GuidAdicional, 0, 0, txtMesa.Text, produtoHappyHour.CodProdutoPai.ToString(), GuidVendaGravar.ToString(), Decimal.Zero, coluna_Taxa_Servico_Item, 0, BaixaHappyHour, ClienteEcfNfe.CpfNoCupomFiscal, ClienteEcfNfe.PontosFidelidade, Nothing)
+                                             False, ClienteEcfNfe.CPF, ClienteEcfNfe.Nome, GuidAdicional, 0, 0, txtMesa.Text, produtoHappyHour.CodProdutoPai.ToString(), GuidVendaGravar.ToString(), Decimal.Zero, coluna_Taxa_Servico_Item, 0, BaixaHappyHour, ClienteEcfNfe.CpfNoCupomFiscal, ClienteEcfNfe.PontosFidelidade, Nothing) = False Then
+                                Return False
+                            End If
 
                             ' **** Vai ter uma colocação dos itens promocionais de baixa de estoque ****
                             If estoqueOnLineHappyHour = True And Config_Vendas_Baixar_Estoque_OnLine = True Then
