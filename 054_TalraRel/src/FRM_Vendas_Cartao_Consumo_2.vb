@@ -678,9 +678,10 @@ SEGUE_COMANDA:
 
                             soma = soma + CDbl2(ArmazenaQuantidade)
 
-                            ' The quantity being entered is what gets compared. For example, with
-                            ' a maximum of 5, entering 6 is refused and entering 5 is accepted.
-                            If CDbl2(ArmazenaQuantidade) > CDbl2(ArmazenaQtdeMaxima) Then
+                            ' The table total including the quantity being entered is what gets
+                            ' compared. For example, with a maximum of 5 and 3 already on the
+                            ' table, entering 3 is refused and entering 2 is accepted.
+                            If soma > CDbl2(ArmazenaQtdeMaxima) Then
 
                                 mensexp = " AVISO " & vbCrLf & vbCrLf
 
@@ -1070,9 +1071,10 @@ MARCA_CODIGO:
                         Else
                             If ListaSetorTOusuario.Count > 0 Then
                                 If MsgBox("Operador não possui este setor em seu perfil de acesso !" & vbCrLf & "  Deseja selecionar outro setor ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Config.paf_nome) = MsgBoxResult.Yes Then
-                                    Call TelaSeletorVenda(True, Me, True, ListaSetorTOusuario)
-                                    SubstituirUsuario()
-                                    GoTo SEGUE
+                                    If TelaSeletorVenda(True, Me, True, ListaSetorTOusuario) = True Then
+                                        SubstituirUsuario()
+                                        GoTo SEGUE
+                                    End If
                                 End If
                             Else
                                 MsgBox("Operador não possui este setor em seu perfil de acesso !", MsgBoxStyle.Exclamation, Config.paf_nome)
