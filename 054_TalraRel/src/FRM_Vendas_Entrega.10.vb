@@ -398,10 +398,11 @@ Partial Public Class FRM_Vendas_Entrega
                 Exit Try
             End If
 
-            If MsgBox("Não foi possível obter resposta da loja, verifique a conexão de internet em ambas as partes (loja e central)." & vbCr & "Caso ainda queira inserir o produto no pedido, tenha certeza de que o mesmo não foi expedido na loja, caso contrário isso poderá causar problemas, continuar ?", MsgBoxStyle.Exclamation, Config.paf_nome) = vbNo Then
+            If MsgBox("Não foi possível obter resposta da loja, verifique a conexão de internet em ambas as partes (loja e central)." & vbCr & "Caso ainda queira inserir o produto no pedido, tenha certeza de que o mesmo não foi expedido na loja, caso contrário isso poderá causar problemas, continuar ?", CType(MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, MsgBoxStyle), Config.paf_nome) = vbNo Then
                 central = False
                 Exit Try
             End If
+            central = True
 
         Catch ex As Exception
             MsgBox(ex.Message)
