@@ -6,7 +6,7 @@ Partial Public Class FRM_Vendas_Entrega
     Inherits DevExpress.XtraEditors.XtraForm
 
     Private Function RetornaHorarioInventarioSPED() As Date
-        Dim RetornoHorario As Date
+        Dim RetornoHorario As Date = Convert.ToDateTime("08:00:00")
         Try
             Dim TabelaHoraSPED As New Data.DataSet
             Dim select_hora_inicio_inventario As String = "SELECT TOP 1 [hora_inicio_inventario_SPED] FROM [Configurações Controles]"
@@ -207,7 +207,7 @@ Partial Public Class FRM_Vendas_Entrega
                                     soma1 = 0
                                 End If
                                 soma1 = soma1 + ArmazenaQuantidade
-                                If ArmazenaQuantidade > ArmazenaQtdeMaxima Then
+                                If soma1 > ArmazenaQtdeMaxima Then
                                     Aviso = " AVISO " & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                                     Aviso = Aviso + " Quantidade lançada supera a quantidade máxima permitida." & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                                     Aviso = Aviso + " Produto      : " & ArmazenaProduto & " (código " & ArmazenaCodigo & ")" & Chr(13) & Chr(10)
