@@ -14,7 +14,7 @@ Partial Public Class FRM_Vendas_Entrega
         ' Imprimir 
         Dim sql As String
         Dim comando As SqlCommand
-        Dim conexao As SqlConnection
+        Dim conexao As SqlConnection = Nothing
         Dim dr As SqlDataReader
         ' Stays "N" when no row is returned or every COO is null. If several rows carry a COO, the
         ' last one read is kept.
@@ -86,6 +86,10 @@ Partial Public Class FRM_Vendas_Entrega
 
         Catch ex As Exception
 
+        Finally
+            If conexao IsNot Nothing Then
+                conexao.Dispose()
+            End If
         End Try
     End Sub
 
