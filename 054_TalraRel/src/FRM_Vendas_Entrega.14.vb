@@ -211,15 +211,20 @@ Partial Public Class FRM_Vendas_Entrega
     ''' </summary>
     Public Function VerificaTEFCancelamento(ByVal TipoTef As String, ByVal Exibe As Boolean) As Boolean
         Dim reco As Boolean = False
+        UsarTEF.Resposta_Negativa_TEF = Nullo
         Try
             Application.DoEvents()
             UsarTEF.Limpa_Arquivos_TEF(TipoTef)
 nova_tentativa:
             If UsarTEF.Verifica_GP_Ativo(TipoTef) = False Then
-                ' Retries with no limit and no pause until the GP reports active. Only when the
+                ' Retries with no limit, pausing between checks, until the GP reports active. Only when the
                 ' TEF application name contains SITEF or INTEGRADORTEF-IP.EXE (any case) does the
                 ' flow go on without it.
-                If InStr(UCase(UsarTEF.Aplicativo_TEF), "SITEF") = 0 And InStr(UCase(UsarTEF.Aplicativo_TEF), "INTEGRADORTEF-IP.EXE") = 0 Then GoTo nova_tentativa
+                If InStr(UCase(UsarTEF.Aplicativo_TEF), "SITEF") = 0 And InStr(UCase(UsarTEF.Aplicativo_TEF), "INTEGRADORTEF-IP.EXE") = 0 Then
+                    Application.DoEvents()
+                    System.Threading.Thread.Sleep(500)
+                    GoTo nova_tentativa
+                End If
             End If
             'Faz a operação de cancelamento TEF
             If UsarTEF.Funcao_Cancela_TEF(CDbl(Cancela_Cupom_Valor), Cancela_Cupom_COO, Cancela_Cupom_ADM, Cancela_Cupom_NSU, Cancela_Cupom_Data, Cancela_Cupom_Hora, TipoTef) = False Then
@@ -253,9 +258,10 @@ nova_tentativa:
                 If UsarECF.ImprimeTEFADMECF(Config.Config_Perifericos_Modelo_ECF, UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF, UsarTEF.Config_Vias_TEF, Config.CaixaNumero, FuncoesDados.ComCLS.comTempECF, Config.ConexaoDadosLocal, Config.Config_Perifericos_Serie_ECF, Config.Config_Data_Movimento_ECF, ClasseFuncoesGerais.ConfigLoja, Config.Config_Perifericos_Numero_ECF, Exibe) = False Then
                     If IO.File.Exists(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF) Then Kill(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF)
                     UsarTEF.Nao_Confirma_TEF(TipoTef, "", "")
+                Else
+                    System.Threading.Thread.Sleep(500)
+                    UsarTEF.Confirma_TEF(True, TipoTef, "", "")
                 End If
-                System.Threading.Thread.Sleep(500)
-                UsarTEF.Confirma_TEF(True, TipoTef, "", "")
             Else
                 UsarTEF.Limpa_Arquivos_TEF(TipoTef)
                 Me.Desbloqueia()
@@ -294,7 +300,11 @@ nova_tentativa:
             If UsarTEF.Verifica_GP_Ativo(TipoTef) = False Then
                 ' Same unbounded wait as in the cancellation, with the same two application names
                 ' let through without an active GP.
-                If InStr(UCase(UsarTEF.Aplicativo_TEF), "SITEF") = 0 And InStr(UCase(UsarTEF.Aplicativo_TEF), "INTEGRADORTEF-IP.EXE") = 0 Then GoTo nova_tentativa
+                If InStr(UCase(UsarTEF.Aplicativo_TEF), "SITEF") = 0 And InStr(UCase(UsarTEF.Aplicativo_TEF), "INTEGRADORTEF-IP.EXE") = 0 Then
+                    Application.DoEvents()
+                    System.Threading.Thread.Sleep(500)
+                    GoTo nova_tentativa
+                End If
             End If
             'Faz a operação de administrador TEF
             If UsarTEF.Funcao_ADM_TEF(TipoTef) = False Then
@@ -329,9 +339,10 @@ nova_tentativa:
                 If UsarECF.ImprimeTEFADMECF(Config.Config_Perifericos_Modelo_ECF, UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF, UsarTEF.Config_Vias_TEF, Config.CaixaNumero, FuncoesDados.ComCLS.comTempECF, Config.ConexaoDadosLocal, Config.Config_Perifericos_Serie_ECF, Config.Config_Data_Movimento_ECF, ClasseFuncoesGerais.ConfigLoja, Config.Config_Perifericos_Numero_ECF, True) = False Then
                     If IO.File.Exists(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF) Then Kill(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF)
                     UsarTEF.Nao_Confirma_TEF(TipoTef, "", "")
+                Else
+                    System.Threading.Thread.Sleep(500)
+                    UsarTEF.Confirma_TEF(True, TipoTef, "", "")
                 End If
-                System.Threading.Thread.Sleep(500)
-                UsarTEF.Confirma_TEF(True, TipoTef, "", "")
             Else
                 UsarTEF.Limpa_Arquivos_TEF(TipoTef)
                 Me.Desbloqueia()
