@@ -222,7 +222,8 @@ Partial Public Class FRM_Vendas_Entrega
             TelaVisualizaCaixas(True)
             LimpaeFoco(txtInputDado, False)
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, "", False)
+            LimpaeFoco(txtInputDado, False)
         End Try
     End Sub
 
@@ -262,7 +263,8 @@ Partial Public Class FRM_Vendas_Entrega
             TelaVisualizaProdutos(True)
             LimpaeFoco(txtInputDado, False)
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, "", False)
+            LimpaeFoco(txtInputDado, False)
         End Try
     End Sub
 
@@ -276,7 +278,8 @@ Partial Public Class FRM_Vendas_Entrega
             TelaVisualizaComissoes(True)
             LimpaeFoco(txtInputDado, False)
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, "", False)
+            LimpaeFoco(txtInputDado, False)
         End Try
     End Sub
 
@@ -331,7 +334,7 @@ Partial Public Class FRM_Vendas_Entrega
             ' Lets the label and input changes paint before the handler returns.
             Application.DoEvents()
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, "", False)
         End Try
     End Sub
 
@@ -339,7 +342,7 @@ Partial Public Class FRM_Vendas_Entrega
         Try
             CancelaCompleto()
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, "", False)
         End Try
     End Sub
 
