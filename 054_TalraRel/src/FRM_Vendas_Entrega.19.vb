@@ -112,6 +112,8 @@ Partial Public Class FRM_Vendas_Entrega
             MudaStatusDigitacao(lblOperacoes, txtInputDado, "Pedido", 8, "", False)
             LimpaeFoco(txtInputDado, True)
         Catch ex As Exception
+            ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClasseFuncoesGerais.MontaInsertErro(ex.Message)
             Exit Sub
         End Try
     End Sub
