@@ -417,10 +417,10 @@ Partial Public Class FRM_Vendas_Entrega
                                 End If
 
                             End If
-15:
+                            GoTo 15
 
-                            ' Label 15 is reached after every branch above, including the
-                            ' emergency jump. The report is sent to the ECF here in every case.
+                            ' Every branch above, including the emergency jump, continues at
+                            ' label 15, so the report is not sent to the ECF a second time.
                             If UsarECF.ImprimeRelatorioGerencialECF(Configuracoes.Config.Config_Perifericos_Modelo_ECF,
                                                                     FuncoesDados.ComCLS.TextoCaixaECF,
                                                                     "Informativos",
@@ -440,6 +440,7 @@ Partial Public Class FRM_Vendas_Entrega
                                     Return False
                                 End If
                             End If
+15:
                         End If
                     End If
                 End If
@@ -713,6 +714,7 @@ Partial Public Class FRM_Vendas_Entrega
                 If Trim(MD5SEG) = "" Then
                     MessageBox.Show(Me, "O MD5 do arquivo ECF.SEG não foi encontrado. Favor verificar.", Configuracoes.Config.paf_aplicativo, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Me.Close()
+                    Return False
                 End If
 
                 'MD-5:
