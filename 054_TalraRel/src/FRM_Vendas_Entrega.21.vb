@@ -199,6 +199,8 @@ Partial Public Class FRM_Vendas_Entrega
                 End If
             End If
         Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         Finally
             FuncoesDados.LimpaeFoco(Me.txtInputDado, False)
         End Try
@@ -419,6 +421,8 @@ Partial Public Class FRM_Vendas_Entrega
                 ClickTelaMesa()
             End If
         Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         End Try
     End Sub
 
