@@ -49,6 +49,7 @@ Partial Public Class FRM_Vendas_Entrega
             Me.Hide()
             Me.Close()
         Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, Me, "", False)
 
         End Try
     End Sub
@@ -150,7 +151,7 @@ Partial Public Class FRM_Vendas_Entrega
             '' Abre tela de controle de gaveta
             FuncoesDados.ControleGaveta()
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, "", False)
         End Try
     End Sub
 
