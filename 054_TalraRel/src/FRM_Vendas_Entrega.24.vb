@@ -317,6 +317,7 @@ Partial Public Class FRM_Vendas_Entrega
                 ' = itemNumero).
                 If QueryExecuteBD(Config.ConexaoDados, "UPDATE [Movimentação] SET [Encerrado] = 0, [Impresso] = 0 WHERE [Mesa] = " & itemNumero, False, True, False) = False Then Retorno = False : Exit Function
                 If QueryExecuteBD(Config.ConexaoDados, "UPDATE [Vendas Especiais] SET [Encerrado] = 0 WHERE [Mesa] = " & itemNumero, False, True, False) = False Then Retorno = False : Exit Function
+                Retorno = True
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
