@@ -415,6 +415,7 @@ Partial Public Class FRM_Vendas_Entrega
 
                     ListaIndexSet(lstProduto.Items.Count - 1)
 
+                    Exit Do
                 End If
             Loop
 
