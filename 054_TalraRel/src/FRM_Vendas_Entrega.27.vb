@@ -184,11 +184,11 @@ Partial Public Class FRM_Vendas_Entrega
         End If
 
         If txtBairro.Text <> "" Then
-            textoAdicionalNF = textoAdicionalNF & " - Bairro:" & txtBairro.Text & "</n>"
+            textoAdicionalNF = textoAdicionalNF & " - Bairro:" & txtBairro.Text
         End If
 
         If txtObs.Text <> "" Then
-            textoAdicionalNF = textoAdicionalNF & " - Obs. Entr:" & txtObs.Text & "</n>"
+            textoAdicionalNF = textoAdicionalNF & " - Obs. Entr:" & txtObs.Text
         End If
 
         ' Each promotional line is trimmed and passed to crtTextoFixo with 40 and 2.
