@@ -171,7 +171,7 @@ Partial Class FRM_Vendas_Entrega
         '
         Me.btnBNF_TEF.Caption = "TEF"
         Me.btnBNF_TEF.Id = 123
-        Me.btnBNF_TEF.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F11), System.Windows.Forms.Keys))
+        Me.btnBNF_TEF.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) Or System.Windows.Forms.Keys.F11), System.Windows.Forms.Keys))
         Me.btnBNF_TEF.Name = "btnBNF_TEF"
         '
         'BarMenuDispedicio
