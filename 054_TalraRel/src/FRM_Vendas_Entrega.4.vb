@@ -105,22 +105,31 @@ t:          Exit Sub
         ' the entry is absent.
         Dim BinaInicio = ClasseFuncoesGerais.CampoRetornoINI("Entregas", "BinaInicio", "3", "C:\ms\misterchefnet\misterchefnet.ini")
         Dim BinaFim As String = RetornoBina.Trim.IndexOf("E")
+        If Convert.ToInt32(BinaFim) < 0 Then BinaFim = RetornoBina.Trim.Length.ToString()
         Dim Telefone As String
 
         Telefone = Nothing
         Dim X As String = RetornoBina.Trim
 
-        primeiro = X.Substring(0, 1)
-        Segundo = X.Substring(1, 1)
-        Terceiro = X.Substring(2, 1)
+        primeiro = X.PadRight(3).Substring(0, 1)
+        Segundo = X.PadRight(3).Substring(1, 1)
+        Terceiro = X.PadRight(3).Substring(2, 1)
         If primeiro = "1" And Segundo = "0" And Terceiro = "0" Then
             ' A reading starting with "100" carries two extra characters, so the phone starts two
-            ' places after BinaInicio and is two shorter. The number always ends before the first
-            ' "E". With BinaInicio 3 and "E" at 14, this takes Substring(5, 9); the other branch
-            ' takes Substring(3, 11).
-            Telefone = X.Substring(Convert.ToInt32(BinaInicio) + 2, Convert.ToInt32(BinaFim) - Convert.ToInt32(BinaInicio) - 2)
+            ' places after BinaInicio and is two shorter. The number ends before the first "E", or
+            ' at the end of the reading when there is none. With BinaInicio 3 and "E" at 14, this
+            ' takes Substring(5, 9); the other branch takes Substring(3, 11).
+            If Convert.ToInt32(BinaFim) >= Convert.ToInt32(BinaInicio) + 2 Then
+                Telefone = X.Substring(Convert.ToInt32(BinaInicio) + 2, Convert.ToInt32(BinaFim) - Convert.ToInt32(BinaInicio) - 2)
+            Else
+                Telefone = X
+            End If
         Else
-            Telefone = X.Trim.Substring((Convert.ToInt32(BinaInicio)), Convert.ToInt32(BinaFim) - Convert.ToInt32(BinaInicio))
+            If Convert.ToInt32(BinaFim) >= Convert.ToInt32(BinaInicio) Then
+                Telefone = X.Trim.Substring((Convert.ToInt32(BinaInicio)), Convert.ToInt32(BinaFim) - Convert.ToInt32(BinaInicio))
+            Else
+                Telefone = X
+            End If
         End If
         ' Only readings longer than seven characters are put in the input field and submitted as
         ' if Enter were pressed.
