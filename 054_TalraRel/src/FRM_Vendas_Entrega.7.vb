@@ -386,7 +386,7 @@ ProdutoEscolhido:
 
                             ' With a maximum of 2, entering 3 shows the warning, returns to
                             ' Quantidade mode and sells nothing.
-                            If CDbl(ArmazenaQuantidade) > CDbl(ArmazenaQtdeMaxima) Then
+                            If dblSoma > CDbl(ArmazenaQtdeMaxima) Then
 
                                 Qtde = " AVISO " & vbNewLine & vbNewLine
 
