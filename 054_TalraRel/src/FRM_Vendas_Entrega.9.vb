@@ -125,7 +125,7 @@ Partial Public Class FRM_Vendas_Entrega
 
                     ' The distinct count was 1, so this lookup is meant to yield that single
                     ' coupon number.
-                    strSQL = "Select [Nº Cupom Entrega] From [Movimentação] Where [Código Cliente] = " & CLng(Val(txtCodigo.Text))
+                    strSQL = "Select [Nº Cupom Entrega] From [Movimentação] Where [Nº Cupom Entrega] IS NOT NULL AND [Código Cliente] = " & CLng(Val(txtCodigo.Text))
 
                     If FuncoesDados.ComCLS.ProcuraCampos1("Nº Cupom Entrega", Config.ConexaoDados, strSQL, False) Then
                         Pedido = FuncoesDados.ComCLS.Retorno1
