@@ -115,9 +115,12 @@ Partial Public Class FRM_RelatorioTemposEntrega
 #Region "Segurança colada na área e filtro"
     Private Sub FRM_RelatorioTemposEntrega_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            ' This runs on every repaint, so the start date takes focus again whenever the form
-            ' redraws.
-            Me.txtDataInicio.Focus()
+            ' This runs on every repaint, but the start date takes focus only on the first one.
+            Static FocoInicialDado As Boolean
+            If Not FocoInicialDado Then
+                FocoInicialDado = True
+                Me.txtDataInicio.Focus()
+            End If
         Catch ex As Exception
 
         End Try
@@ -221,7 +224,7 @@ Partial Public Class FRM_RelatorioTemposEntrega
         End If
 
         Try
-            ExportaRelatoriosExcel(GridControl2, "C:\Ms\DraveDex\Relatorios\", "RelatoriosProdutosAtendente.xls", "Arquivos Excel (*.xls)|*.xls")
+            ExportaRelatoriosExcel(GridControl2, "C:\Ms\DraveDex\Relatorios\", "RelatoriosComissoes.xls", "Arquivos Excel (*.xls)|*.xls")
         Catch ex As Exception
             Me.Cursor = Cursors.Default
         End Try
@@ -229,7 +232,7 @@ Partial Public Class FRM_RelatorioTemposEntrega
 
     Private Sub btnMenuExportarExcelProdutos_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportarExcelProdutos.ItemClick
         Try
-            ExportaRelatoriosExcel(GridControl1, "C:\Ms\DraveDex\Relatorios\", "RelatoriosComissoes.xls", "Arquivos Excel (*.xls)|*.xls")
+            ExportaRelatoriosExcel(GridControl1, "C:\Ms\DraveDex\Relatorios\", "RelatoriosProdutosAtendente.xls", "Arquivos Excel (*.xls)|*.xls")
         Catch ex As Exception
             Me.Cursor = Cursors.Default
         End Try
