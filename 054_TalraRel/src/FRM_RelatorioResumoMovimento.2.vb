@@ -168,7 +168,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
             If Not Config.Config_Controle_Nao_Usar_Balcao Then
                 Comando = "SELECT SUM([Número Pessoas]) 'Valor' FROM Caixa " & _
-                                "WHERE [Data Caixa] >= " & DataInicial & " AND [Data Caixa] <= " & DataFinal & " AND Setor = 'BALCAO' AND " & SelecaoLojas & PeriodoEscolhido
+                                "WHERE [Data Caixa] >= " & DataInicial & " AND [Data Caixa] <= " & DataFinal & " AND Setor = 'BALCÃO' AND " & SelecaoLojas & PeriodoEscolhido
 
                 Grava_Arquivo_Texto("C:\Ms\Misterchefnet\Comando.txt", Comando)
 

@@ -215,7 +215,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
 
                 SQL_Comando = "SELECT SUM([Número Pessoas]) 'Valor' FROM Caixa "
-                SQL_Comando = SQL_Comando & "WHERE [Data Caixa] >= " & DataInicial & " AND [Data Caixa] <= " & DataFinal & " AND Setor = 'BALCAO' AND " & SelecaoLojas & PeriodoEscolhido
+                SQL_Comando = SQL_Comando & "WHERE [Data Caixa] >= " & DataInicial & " AND [Data Caixa] <= " & DataFinal & " AND Setor = 'BALCÃO' AND " & SelecaoLojas & PeriodoEscolhido
 
                 Grava_Arquivo_Texto("C:\Ms\Misterchefnet\Comando.txt", SQL_Comando)
 

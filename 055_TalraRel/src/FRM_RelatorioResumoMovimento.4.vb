@@ -18,7 +18,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             If Not UsarCLS.Config_Controle_Nao_Usar_Balcao Then
                 If Not UsarCLS.Config_Controle_Contabilizar_Ticket_Medio_Produto Then
                     ComandoADD = "SELECT SUM([Número Pessoas]) 'Valor' FROM Caixa "
-                    ComandoADD += "WHERE [Data Caixa] >= " + DataInicial + " AND [Data Caixa] <= " + DataFinal + " AND Setor = 'BALCAO' AND " + SelecaoLojas + PeriodoEscolhido
+                    ComandoADD += "WHERE [Data Caixa] >= " + DataInicial + " AND [Data Caixa] <= " + DataFinal + " AND Setor = 'BALCÃO' AND " + SelecaoLojas + PeriodoEscolhido
                 Else
                     ComandoADD = "SELECT " + vbCrLf
                     ComandoADD += "    SUM(P.[Quantidade]) 'Valor'" + vbCrLf
