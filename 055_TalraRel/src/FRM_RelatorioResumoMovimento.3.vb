@@ -373,7 +373,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             End If
 
             SQL_Comando = "SELECT SUM(R.Quantidade * R.[Preço]) / "
-            SQL_Comando = SQL_Comando & "(SELECT SUM([Número Pessoas]) FROM Caixa WHERE [Data Caixa] >= " & DataInicial & " AND [Data Caixa]<= " & DataFinal & " AND " & SelecaoLojas & PeriodoEscolhido & " ) 'Valor' "
+            SQL_Comando = SQL_Comando & "NULLIF((SELECT SUM([Número Pessoas]) FROM Caixa WHERE [Data Caixa] >= " & DataInicial & " AND [Data Caixa]<= " & DataFinal & " AND " & SelecaoLojas & PeriodoEscolhido & " ), 0) 'Valor' "
             SQL_Comando = SQL_Comando & "FROM [Produto] R WHERE R.[Data Caixa] >= " & DataInicial & " AND R.[Data Caixa]<= " & DataFinal & " AND R.[Composição] = 0 AND " & SelecaoLojasC & PeriodoEscolhido
 
 

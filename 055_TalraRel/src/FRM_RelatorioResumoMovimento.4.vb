@@ -169,7 +169,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             '#Region "TICKET MEDIO DOS PRODUTOS"
             If Not UsarCLS.Config_Controle_Contabilizar_Ticket_Medio_Produto Then
                 ComandoADD = "SELECT SUM(R.Quantidade * R.[Preço]) / "
-                ComandoADD += "(SELECT SUM([Número Pessoas]) FROM Caixa WHERE [Data Caixa] >= " + DataInicial + " AND [Data Caixa]<= " + DataFinal + " AND " + SelecaoLojas + PeriodoEscolhido + " ) 'Valor' "
+                ComandoADD += "NULLIF((SELECT SUM([Número Pessoas]) FROM Caixa WHERE [Data Caixa] >= " + DataInicial + " AND [Data Caixa]<= " + DataFinal + " AND " + SelecaoLojas + PeriodoEscolhido + " ), 0) 'Valor' "
                 ComandoADD += "FROM [Produto] R WHERE R.[Data Caixa] >= " + DataInicial + " AND R.[Data Caixa]<= " + DataFinal + " AND R.[Composição] = 0 AND " + SelecaoLojasC + PeriodoEscolhido
             Else
                 ComandoADD = "SELECT " + vbCrLf
