@@ -222,11 +222,10 @@ Partial Public Class FRM_RelatorioResumoMovimento
             LinhaDataRow("Descrição") = "TICKET MEDIO"
 
             ' Ticket average is products divided by coupons, for example 1500.00 / 60 = 25.00.
-            ' With both values at 0 the division is 0/0. The comparison below catches the text
-            ' expected for that case and shows zero in its place.
+            ' A coupon count of 0 is shown as zero in place of the division's result.
             valorTicket = FormataPreco(CDblMister(Valor_Produto) / CDblMister(QuantidadeComanda))
 
-            If valorTicket = "NaN (Não é u" Then
+            If valorTicket = "NaN (Não é u" OrElse CDblMister(QuantidadeComanda) = 0 Then
                 LinhaDataRow("Mulher") = FormataPreco(0)
             Else
                 ' The ticket average is written to "Mulher", while PRODUTOS uses "Valor" and
@@ -381,7 +380,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             ' Valor_Produto holds the single SUM row from the products query, and ValorComanda
             ' holds the summed daily counts.
             ValorTicket = FormataPreco(CDblMister(Valor_Produto) / CDblMister(ValorComanda))
-            If ValorTicket = "NaN (Não é u" Then
+            If ValorTicket = "NaN (Não é u" OrElse CDblMister(ValorComanda) = 0 Then
                 LinhaDataRow("Mulher") = FormataPreco(0)
             Else
                 LinhaDataRow("Mulher") = ValorTicket
@@ -665,9 +664,9 @@ Partial Public Class FRM_RelatorioResumoMovimento
             LinhaDataRow("Descrição") = "TICKET MEDIO"
 
             ' The products sum over the summed daily coupon counts gives the FRANQUIA 2 average
-            ' ticket. The 0/0 case is shown as zero.
+            ' ticket. A coupon count of 0 is shown as zero.
             ValorTicket = FormataPreco(CDblMister(Valor_Produto) / CDblMister(ValorComanda))
-            If ValorTicket = "NaN (Não é u" Then
+            If ValorTicket = "NaN (Não é u" OrElse CDblMister(ValorComanda) = 0 Then
                 LinhaDataRow("Mulher") = FormataPreco(0)
             Else
                 LinhaDataRow("Mulher") = ValorTicket

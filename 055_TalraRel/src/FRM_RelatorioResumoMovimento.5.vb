@@ -432,7 +432,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             LinhaDataRow.Item("Tipo") = "6.FRANQUIA"
             LinhaDataRow.Item("Descrição") = "TICKET MEDIO"
             Comando3 = FormataPreco(CDblMister(SMISUM) / CDblMister(SMICOU))
-            If Comando3 = "NaN (Não é u" Then
+            If Comando3 = "NaN (Não é u" OrElse CDblMister(SMICOU) = 0 Then
                 LinhaDataRow.Item("Mulher") = FormataPreco(0)
             Else
                 LinhaDataRow.Item("Mulher") = Comando3

@@ -87,7 +87,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             LinhaDataRow("Tipo") = "6.FRANQUIA"
             LinhaDataRow("Descrição") = "TICKET MEDIO"
             sourceValue = FormataPreco(CDblMister(Valor) / CDblMister(Pessoas))
-            If StrComp(sourceValue, "NaN (Não é u") = 0 Then
+            If StrComp(sourceValue, "NaN (Não é u") = 0 OrElse CDblMister(Pessoas) = 0 Then
                 LinhaDataRow("Mulher") = FormataPreco(0)
             Else
                 LinhaDataRow("Mulher") = sourceValue
@@ -188,7 +188,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             LinhaDataRow("Tipo") = "7.FRANQUIA 2"
             LinhaDataRow("Descrição") = "TICKET MEDIO"
             sourceValue = FormataPreco(CDblMister(Valor) / CDblMister(Pessoas))
-            If StrComp(sourceValue, "NaN (Não é u") = 0 Then
+            If StrComp(sourceValue, "NaN (Não é u") = 0 OrElse CDblMister(Pessoas) = 0 Then
                 LinhaDataRow("Mulher") = FormataPreco(0)
             Else
                 LinhaDataRow("Mulher") = sourceValue
@@ -277,7 +277,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             LinhaDataRow("Tipo") = "7.FRANQUIA 2"
             LinhaDataRow("Descrição") = "TICKET MEDIO"
             sourceValue = FormataPreco(CDblMister(Valor) / CDblMister(Pessoas))
-            If StrComp(sourceValue, "NaN (Não é u") = 0 Then
+            If StrComp(sourceValue, "NaN (Não é u") = 0 OrElse CDblMister(Pessoas) = 0 Then
                 LinhaDataRow("Mulher") = FormataPreco(0)
             Else
                 LinhaDataRow("Mulher") = sourceValue
