@@ -159,7 +159,7 @@ Partial Public Class FRM_RelatorioProdutosSetor
         Try
             ' An empty grid stops here. The Finally block still restores the cursor.
             If GridView2.DataRowCount = 0 Then
-                MsgBox("Lista sem dados !", MsgBoxStyle.AbortRetryIgnore, paf_nome)
+                MsgBox("Lista sem dados !", MsgBoxStyle.Information, paf_nome)
                 Exit Function
             End If
             Cursor.Current = Cursors.WaitCursor
