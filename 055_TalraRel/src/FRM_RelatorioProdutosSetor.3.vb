@@ -340,6 +340,7 @@ Partial Public Class FRM_RelatorioProdutosSetor
 
             ' With a single store and no other grouping, the only group would repeat the footer
             ' totals. Group sums are only added when there is more than one group to compare.
+            GridView2.GroupSummary.Clear()
             If TotalMarcados > 1 Or ChkCaixa.Checked = True Or ChkOperador.Checked = True Or ChkPeriodo.Checked = True Then
 
                 ' These sums are added to GridView2's group summary and look up their columns by
