@@ -186,9 +186,9 @@ Partial Public Class FRM_RelatorioTemposEntrega
             Select1 = Select1 & " inner join [Funcionários] "
             Select1 = Select1 & " ON C.[Código Vendedor]=[Funcionários].[Código Funcionário] and "
             Select1 = Select1 & " C.[Loja]=[Funcionários].[Loja] INNER JOIN  Clientes ON C.[Código Cliente] = Clientes.[Código Cliente] AND C.Loja = Clientes.Loja"
-            ' The outer query only decides which attendant and neighbourhood rows appear; its
-            ' filter lacks the Repique condition the subqueries apply.
-            Select1 = Select1 & " Where C.Entrega=1 and  C.[Tempo Total Entrega]>0 "
+            ' The outer query only decides which attendant and neighbourhood rows appear; like
+            ' the subqueries, it leaves out Repique rows.
+            Select1 = Select1 & " Where C.Entrega=1 and  C.[Tempo Total Entrega]>0 and C.Repique=0 "
             Comando1 = Select1 & " and C.[Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND C.[Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojasC & ""
 
             ' Comissão is part of the grouping, so one attendant can take several rows in a
