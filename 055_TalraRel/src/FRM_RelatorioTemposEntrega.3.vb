@@ -23,7 +23,7 @@ Partial Public Class FRM_RelatorioTemposEntrega
 
             ' The folder and file name passed here are the defaults the save dialog is given, with
             ' the filter limiting it to .xls files.
-            ExportaRelatoriosExcel(Me.GridControl2, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosProdutosAtendente.xls", _
+            ExportaRelatoriosExcel(Me.GridControl2, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosComissoes.xls", _
                                    "Arquivos Excel (*.xls)|*.xls")
 
         Catch ex As Exception
@@ -40,7 +40,7 @@ Partial Public Class FRM_RelatorioTemposEntrega
         Try
 
 
-            ExportaRelatoriosExcel(Me.GridControl1, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosComissoes.xls", _
+            ExportaRelatoriosExcel(Me.GridControl1, "C:\Ms\MisterChefNet\Relatorios\", "RelatoriosProdutosAtendente.xls", _
                                    "Arquivos Excel (*.xls)|*.xls")
 
         Catch ex As Exception
