@@ -217,9 +217,9 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
                             ' AdicionaColunasTerminais, or the grid column stays empty. Each
                             ' subquery ends with a comma that the Total expression appended after
                             ' the loop closes.
-                            Comando = Comando & " (Select Sum(Quantidade) from Produto where [Nº Terminal]=" & Me.GridView1.GetRowCellDisplayText(i, "Terminal") & "  AND [Código Produto]=C.[Código Produto] and " & ComandoTerminal & " and [Grupo] = C.Grupo and [SubGrupo] = C.SubGrupo)  'Terminal" & Me.GridView1.GetRowCellDisplayText(i, "Terminal") & "',"
+                            Comando = Comando & " (Select Sum(Quantidade) from Produto where [Nº Terminal]=" & Me.GridView1.GetRowCellDisplayText(i, "Terminal") & "  AND [Código Produto]=C.[Código Produto] and " & ComandoTerminal & " and [Grupo] = C.Grupo and [SubGrupo] = C.SubGrupo and [Composição] = 0)  'Terminal" & Me.GridView1.GetRowCellDisplayText(i, "Terminal") & "',"
                         Else
-                            Comando = Comando & " (Select Sum(Quantidade*Preço) from Produto where [Nº Terminal]=" & Me.GridView1.GetRowCellDisplayText(i, "Terminal") & "  AND [Código Produto]=C.[Código Produto] and " & ComandoTerminal & " and [Grupo] = C.Grupo and [SubGrupo] = C.SubGrupo)  'Terminal" & Me.GridView1.GetRowCellDisplayText(i, "Terminal") & "',"
+                            Comando = Comando & " (Select Sum(Quantidade*Preço) from Produto where [Nº Terminal]=" & Me.GridView1.GetRowCellDisplayText(i, "Terminal") & "  AND [Código Produto]=C.[Código Produto] and " & ComandoTerminal & " and [Grupo] = C.Grupo and [SubGrupo] = C.SubGrupo and [Composição] = 0)  'Terminal" & Me.GridView1.GetRowCellDisplayText(i, "Terminal") & "',"
                         End If
                         If Terminal = "" Then
                             Terminal = Terminal & "(C.[Nº Terminal]=" & Me.GridView1.GetRowCellDisplayText(i, "Terminal")
