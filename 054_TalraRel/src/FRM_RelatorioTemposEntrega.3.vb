@@ -24,6 +24,8 @@ Partial Public Class FRM_RelatorioTemposEntrega
             Exit Sub
         End If
         Cursor.Current = Cursors.WaitCursor
+        Dim DataUmFiltro As String = arzDataUmRelatorio
+        Dim DataDoisFiltro As String = arzDataDoisRelatorio
         Try
             Dim printing_system As New PrintingSystem()
             Dim link As New PrintableComponentLink(printing_system)
@@ -59,6 +61,10 @@ Partial Public Class FRM_RelatorioTemposEntrega
             link.ShowPreviewDialog()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
+        Finally
+            ' The SQL-formatted dates Filtrar stored are put back for CarregaProdutos.
+            arzDataUmRelatorio = DataUmFiltro
+            arzDataDoisRelatorio = DataDoisFiltro
         End Try
         ' This runs after the Try block, so the cursor is restored even when an error message was
         ' shown.
@@ -76,6 +82,8 @@ Partial Public Class FRM_RelatorioTemposEntrega
         End If
 
         Cursor.Current = Cursors.WaitCursor
+        Dim DataUmFiltro As String = arzDataUmRelatorio
+        Dim DataDoisFiltro As String = arzDataDoisRelatorio
         Try
             Dim printing_system As New PrintingSystem()
             Dim link As New PrintableComponentLink(printing_system)
@@ -108,6 +116,10 @@ Partial Public Class FRM_RelatorioTemposEntrega
             link.ShowPreviewDialog()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
+        Finally
+            ' The SQL-formatted dates Filtrar stored are put back for CarregaProdutos.
+            arzDataUmRelatorio = DataUmFiltro
+            arzDataDoisRelatorio = DataDoisFiltro
         End Try
         Cursor.Current = Cursors.Default
     End Sub
