@@ -328,11 +328,15 @@ Public Class FRM_RelatorioProdutosSetor
         Return Acc
     End Function
     ''' <summary>
-    ''' Runs on every repaint, so focus returns to the start date whenever the form repaints.
+    ''' Runs on every repaint, but focus goes to the start date only on the first one.
     ''' </summary>
     Private Sub FRM_RelatorioProdutosSetor_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            txtDataInicio.Focus()
+            Static focoInicial As Boolean
+            If Not focoInicial Then
+                focoInicial = True
+                txtDataInicio.Focus()
+            End If
         Catch ex As Exception
         End Try
     End Sub

@@ -476,7 +476,12 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
 
     Private Sub FRM_RelatorioProdutosVendidosTerminais_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            txtDataInicio.Focus()
+            ' Focus goes to the start date only on the first repaint, not on every one.
+            Static focoInicial As Boolean
+            If Not focoInicial Then
+                focoInicial = True
+                txtDataInicio.Focus()
+            End If
         Catch ex As Exception
 
         End Try
