@@ -184,6 +184,24 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 7, Venda de Produtos por Terminal: a terminal's column counts the product as sold,
+    ' not the parts of a combo rung up with it, so it matches Total
+    <Fact>
+    Public Sub Relatorio7TerminalSemComposicao()
+        For Each venda In {"0, 2", "1, 3"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Grupo], [SubGrupo], [Loja], [Data Caixa], [Preço], [Nº Terminal], [Composição], [Quantidade]) VALUES (993307, 'TESTE REL3 PASTEL', 'SALGADOS', 'FRITOS', 1, '" & Dia & "', 4, 5, " & venda & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioProdutosVendidosTerminais)("7",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL3 PASTEL")
+                Assert.Single(l)
+                Assert.Equal(2D, CDec(Valor(t, "GridView2", l(0), "Total")))
+                Assert.Equal(2D, CDec(Valor(t, "GridView2", l(0), "Terminal5")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Report 30, Venda por Setor: the day's sales by sector (counter, card, table, delivery)
     ' and their total
     <Fact>
