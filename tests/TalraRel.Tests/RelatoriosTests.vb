@@ -293,6 +293,25 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 36, Tempos de Entregas: a driver whose only delivery of the period is a tip row
+    ' gets no row, and the report of the other deliveries is shown without an error
+    <Fact>
+    Public Sub Relatorio36EntregadorSoComRepique()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Bairro], [Loja]) VALUES (993236, 'TESTE I32 CLIENTE', 'TESTE I32 BAIRRO', 1)")
+        Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Loja]) VALUES (9932, 'TESTE I32 MOTOBOY', 1)")
+        For Each entrega In {"1, 20, 40, 10, 30, 0", "9932, 90, 90, 90, 90, 1"}
+            Ambiente.Consulta("INSERT INTO [Comissões] ([Código Cliente], [Loja], [Data Caixa], [Entrega], [Código Vendedor], [Tempo Entrega], [Tempo Total Entrega], [Tempo Preparo], [Tempo Combinado], [Repique]) VALUES (993236, 1, '" & Dia & "', 1, " & entrega & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioTemposEntrega)("36",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Bairro")) = "TESTE I32 BAIRRO").ToList()
+                Assert.Equal("1", CStr(vista.GetRowCellValue(Assert.Single(linhas), "Código Vendedor")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ''' <summary>Opens a listing (no period) and presses its Filtrar where it has one.</summary>
     Private Shared Function Listagem(Of T As Form)(ByVal numero As String, ByVal campo As String) As List(Of String)
         Dim valores As New List(Of String)
