@@ -207,7 +207,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
 
 
             ' The message appears only when every view listed here has no data rows.
-            If GridView1.DataRowCount = 0 And GridView7.DataRowCount = 0 And GridView9.DataRowCount = 0 And GridView11.DataRowCount = 0 And GridView13.DataRowCount = 0 And GridView3.DataRowCount = 0 And GridView7.DataRowCount = 0 And GridView15.DataRowCount = 0 And GridView19.DataRowCount = 0 Then
+            If GridView1.DataRowCount = 0 And GridView7.DataRowCount = 0 And GridView9.DataRowCount = 0 And GridView11.DataRowCount = 0 And GridView13.DataRowCount = 0 And GridView3.DataRowCount = 0 And GridView17.DataRowCount = 0 And GridView15.DataRowCount = 0 And GridView19.DataRowCount = 0 Then
                 MontaMsgBox("Nenhum registro encontrado !", 1, UsarCLS.paf_nome)
                 LimpaeFoco(txtDataInicio, False)
             End If
