@@ -74,7 +74,7 @@ Partial Class FRM_Relatorio_Analise_Produto_2
         Me.ColDiferencaInventario.OptionsFilter.AllowAutoFilter = False
         Me.ColDiferencaInventario.OptionsFilter.AllowFilter = False
         Me.ColDiferencaInventario.SummaryItem.DisplayFormat = "{0:n3}"
-        Me.ColDiferencaInventario.SummaryItem.FieldName = "Quantidade Estoque"
+        Me.ColDiferencaInventario.SummaryItem.FieldName = "Diferença"
         Me.ColDiferencaInventario.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
         Me.ColDiferencaInventario.Visible = True
         Me.ColDiferencaInventario.VisibleIndex = 3
