@@ -69,7 +69,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
 
                 'Modificado Total - 08/06/2006
                 '------------------------------------
-                SqlInv = "SELECT * FROM [ESTOQUE] WHERE (([Produto Composto] = 0) or ([Produto Composto] = 1 and [Processado] = 1))"
+                SqlInv = "SELECT * FROM [ESTOQUE] WHERE (([Produto Composto] = 0) or ([Produto Composto] = 1 and [Processado] = 1)) And ((1 = 1)"
 
                 If chkIntervaloCodigos.CheckState = CheckState.Checked Then
                     If txtCodigoInicio.Text <> FuncoesDados.Nullo Then
@@ -132,7 +132,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
                     Next
                 End If
 
-                SqlInv &= " And Loja = " & UsarCLS.ConfigLoja
+                SqlInv &= ") And Loja = " & UsarCLS.ConfigLoja
 
                 'end Modificado total - 08/06/2006
                 '------------------------------------
