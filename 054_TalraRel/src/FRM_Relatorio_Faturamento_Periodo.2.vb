@@ -259,6 +259,8 @@ Partial Public Class FRM_Relatorio_Faturamento_Periodo
             printableComponentLink1.PrintingSystem.ShowMarginsWarning = False
             printableComponentLink1.CreateDocument()
             printableComponentLink1.ShowPreviewDialog()
+            printableComponentLink1.PrintingSystem.Dispose()
+            printableComponentLink1.Dispose()
             Return True
 
         Catch ex As Exception
@@ -440,6 +442,7 @@ Partial Public Class FRM_Relatorio_Faturamento_Periodo
             End If
 
             Dim coluna As GridColumn
+            GridView2.GroupSummary.Clear()
             For Each coluna In GridView2.Columns
 
                 ' Only the fields named "1", "2", "3" and "Total" get a group sum, formatted with
