@@ -109,11 +109,11 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
             End If
 
             ' When grouping by store, each count is tied to the row's own store. Otherwise the
-            ' count spans all selected stores.
+            ' count spans all selected stores, tested on the subquery's own P2 rows.
             If chkLoja.Checked = True Then
                 FilLoja = " AND P2.[Loja] = P.[Loja]"
             Else
-                FilLoja = " AND " & SelecaoLojaC
+                FilLoja = " AND " & Replace(SelecaoLojaC, "P.", "P2.")
             End If
 
             Dim Comando As String
@@ -145,7 +145,7 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
                 ' This match relies on the culture's time format writing the 23:30 step as
                 ' "23:30:00". The label for this slot ends in "00:00".
                 If InStr(DataIni, "23:30:00") Then
-                    Comando = Comando & "(SELECT COUNT(DISTINCT(P2.[Código Cliente])) FROM [Produto] P2 INNER JOIN [Clientes] C2 ON P2.[Código Cliente] = C2.[Código Cliente] AND P2.[Loja Cliente] = C2.[Loja] WHERE CONVERT(CHAR(8),P2.[Data/Hora Venda], 108) >= " & Formata_Texto_Dados(CDate(DataIni).ToLongTimeString) & " AND CONVERT(CHAR(8),P2.[Data/Hora Venda], 108) < " & Formata_Texto_Dados("00:00:00") & FilSetor & FilTipoFunc & FilLoja & " AND P2.[Composição] = 0 AND P2.[Data Venda] = P.[Data Venda]) '" & CDate(DataIni).ToShortTimeString & " a 00:00', "
+                    Comando = Comando & "(SELECT COUNT(DISTINCT(P2.[Código Cliente])) FROM [Produto] P2 INNER JOIN [Clientes] C2 ON P2.[Código Cliente] = C2.[Código Cliente] AND P2.[Loja Cliente] = C2.[Loja] WHERE CONVERT(CHAR(8),P2.[Data/Hora Venda], 108) >= " & Formata_Texto_Dados(CDate(DataIni).ToLongTimeString) & " AND CONVERT(CHAR(8),P2.[Data/Hora Venda], 108) <= " & Formata_Texto_Dados("23:59:59") & FilSetor & FilTipoFunc & FilLoja & " AND P2.[Composição] = 0 AND P2.[Data Venda] = P.[Data Venda]) '" & CDate(DataIni).ToShortTimeString & " a 00:00', "
                 ElseIf DataIni.Length < 11 Then
                     Comando = Comando & "(SELECT COUNT(DISTINCT(P2.[Código Cliente])) FROM [Produto] P2 INNER JOIN [Clientes] C2 ON P2.[Código Cliente] = C2.[Código Cliente] AND P2.[Loja Cliente] = C2.[Loja] WHERE CONVERT(CHAR(8),P2.[Data/Hora Venda], 108) >= " & Formata_Texto_Dados("00:00:00") & " AND CONVERT(CHAR(8),P2.[Data/Hora Venda], 108) < " & Formata_Texto_Dados(DateAdd(DateInterval.Minute, 30, CDate(DataIni)).ToLongTimeString) & FilSetor & FilTipoFunc & FilLoja & " AND P2.[Composição] = 0 AND P2.[Data Venda] = P.[Data Venda]) '00:00: a " & CDate(DateAdd(DateInterval.Minute, 30, CDate(DataIni))).ToShortTimeString & "', "
                 Else
@@ -186,9 +186,11 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
                 Comando = Comando & "	C.[Nome Tipo Funcionário], "
             End If
 
-            ' P.[Loja] is always in GROUP BY, so rows stay split by store and date even when store
-            ' grouping is off.
-            Comando = Comando & "	P.[Loja], "
+            ' P.[Loja] is in GROUP BY only when store grouping is on, so rows split by store only
+            ' then.
+            If chkLoja.Checked = True Then
+                Comando = Comando & "	P.[Loja], "
+            End If
             Comando = Comando & "    P.[Data Venda]"
 
             ' The built SQL is written to a text file on each run.
