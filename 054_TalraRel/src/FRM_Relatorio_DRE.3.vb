@@ -87,7 +87,7 @@ Partial Public Class FRM_Relatorio_DRE
          Dim hf As PageHeaderFooter = New PageHeaderFooter(Nothing, pageFooterArea)
 
          FuncoesDados.Figura = PictureBox1.Image
-         Link.PageHeaderFooter = Nothing
+         Link.PageHeaderFooter = hf
 
          Link.Margins.Bottom = 5
          Link.Margins.Top = 5
