@@ -327,6 +327,8 @@ Public Class FRM_Relatorio_Comodato_Consignacao_Atraso
 
             LINK1.CreateDocument()
             LINK1.ShowPreviewDialog()
+            LINK1.PrintingSystem.Dispose()
+            LINK1.Dispose()
             PrintRelatorioFRM = True
         Catch err As Exception
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(err.Message, True)

@@ -94,6 +94,8 @@ Partial Public Class FRM_Relatorio_Consumo_Clientes_Detalhado
 
 
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
           
             PrintRelatorioFRM1 = True
@@ -178,6 +180,8 @@ Partial Public Class FRM_Relatorio_Consumo_Clientes_Detalhado
 
 
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
 
             PrintRelatorioFRM2 = True

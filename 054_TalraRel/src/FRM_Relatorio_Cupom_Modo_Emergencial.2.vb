@@ -335,6 +335,8 @@ Partial Public Class FRM_Relatorio_Cupom_Modo_Emergencial
 
             printableComponentLink1.CreateDocument()
             printableComponentLink1.ShowPreviewDialog()
+            printableComponentLink1.PrintingSystem.Dispose()
+            printableComponentLink1.Dispose()
 
             PrintRelatorioFRM = True
 

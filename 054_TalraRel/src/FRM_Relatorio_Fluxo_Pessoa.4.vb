@@ -310,6 +310,8 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
 
             prtLink.CreateDocument()
             prtLink.ShowPreviewDialog()
+            prtLink.PrintingSystem.Dispose()
+            prtLink.Dispose()
 
             PrintRelatorioFRM = True
 
