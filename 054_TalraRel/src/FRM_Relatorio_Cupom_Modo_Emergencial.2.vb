@@ -352,8 +352,12 @@ Partial Public Class FRM_Relatorio_Cupom_Modo_Emergencial
 
     End Function
 
+    Private FocoInicialDado As Boolean = False
+
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            If FocoInicialDado Then Exit Sub
+            FocoInicialDado = True
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try

@@ -128,9 +128,13 @@ Partial Public Class FRM_Relatorio_DRE
       End Try
    End Sub
 
+   Private FocoInicialDado As Boolean = False
+
    Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
       Try
-         ' This runs on every repaint, not only once when the form opens.
+         ' Focus goes to the year only on the first paint, when the form opens.
+         If FocoInicialDado Then Exit Sub
+         FocoInicialDado = True
          FuncoesDados.LimpaeFoco(Me.cbAno, False)
       Catch ex As Exception
 

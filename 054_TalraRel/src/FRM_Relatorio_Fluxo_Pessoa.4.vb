@@ -324,11 +324,15 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
 
     End Function
 
+    Private FocoInicialDado As Boolean = False
+
     ''' <summary>
-    ''' This runs on every repaint, so focus keeps going back to the start date.
+    ''' This acts on the first paint only, so focus starts on the start date when the form is shown.
     ''' </summary>
     Private Sub FRM_RelatorioProdutosVendidos_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            If FocoInicialDado Then Exit Sub
+            FocoInicialDado = True
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try

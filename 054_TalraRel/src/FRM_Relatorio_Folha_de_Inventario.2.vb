@@ -184,10 +184,13 @@ Partial Public Class FRM_Relatorio_Folha_de_Inventario
         End Try
     End Function
 
+    Private FocoInicialDado As Boolean = False
+
     Private Sub FRM_Relatorio_Folha_de_Inventario_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            ' Runs on every repaint, so focus goes back to the start date each time the form is
-            ' redrawn.
+            ' Acts on the first paint only, so focus starts on the start date when the form opens.
+            If FocoInicialDado Then Exit Sub
+            FocoInicialDado = True
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try
