@@ -105,15 +105,16 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
                 Sql2 = Nothing
             End If
             ' With chkLoja checked, the subquery is tied to the outer row's store, so each grouped
-            ' row counts only that store's customers. Without it, the store selection text is
-            ' appended instead. Space(1) keeps a gap before the next AND.
+            ' row counts only that store's customers. Without it, the store selection is
+            ' appended instead, applied to the subquery's own P2 rows. Space(1) keeps a gap before
+            ' the next AND.
             If chkLoja.Checked = True Then
                 Sql1 = "AND P2.[Loja] = P.[Loja] "
             Else
-                Sql1 = "AND " & SelecaoLojaC & Space(1)
+                Sql1 = "AND " & Replace(SelecaoLojaC, "P.", "P2.") & Space(1)
             End If
 
-            strSql = "SELECT "
+            strSql = "SELECT DISTINCT "
             strSql = strSql & vbTab & "0 'Padrao', "
 
             ' These optional columns must match the GROUP BY columns below one for one. If a

@@ -108,7 +108,7 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
                 ' With stores split out, each count is tied to the store of its outer row.
                 FiltroLoja = " AND P2.[Loja] = P.[Loja]"
             Else
-                FiltroLoja = " AND " & SelecaoLojaC
+                FiltroLoja = " AND " & Replace(SelecaoLojaC, "P.", "P2.")
             End If
 
             ComandoSQL = "SELECT "
@@ -148,7 +148,7 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
                         ComandoSQL = ComandoSQL & "(SELECT COUNT(DISTINCT(P2.[Código Cliente])) FROM [Produto] P2 INNER JOIN [Clientes] C2 ON P2.[Código Cliente] = C2.[Código Cliente] AND P2.[Loja Cliente] = C2.[Loja] WHERE CONVERT(CHAR(8),P2.[Data/Hora Venda], 108) >= " & UsarCLS.Formata_Texto_Dados(CDate(DataUmComp).ToLongTimeString) & " AND CONVERT(CHAR(8),P2.[Data/Hora Venda], 108) < " & UsarCLS.Formata_Texto_Dados(DateAdd(DateInterval.Minute, 30, CDate(DataUmComp)).ToLongTimeString) & FiltroSetor & FiltroFuncionario & FiltroLoja & " AND P2.[Composição] = 0 AND P2.[Data Venda] = P.[Data Venda]) '" & CDate(DataUmComp).ToShortTimeString & " a " & DateAdd(DateInterval.Minute, 30, CDate(DataUmComp)).ToShortTimeString & "', "
                     End If
                 Else
-                    ComandoSQL = ComandoSQL & "(SELECT COUNT(DISTINCT(P2.[Código Cliente])) FROM [Produto] P2 INNER JOIN [Clientes] C2 ON P2.[Código Cliente] = C2.[Código Cliente] AND P2.[Loja Cliente] = C2.[Loja] WHERE CONVERT(CHAR(8),P2.[Data/Hora Venda], 108) >= " & UsarCLS.Formata_Texto_Dados(CDate(DataUmComp).ToLongTimeString) & " AND CONVERT(CHAR(8),P2.[Data/Hora Venda], 108) < " & UsarCLS.Formata_Texto_Dados("00:00:00") & FiltroSetor & FiltroFuncionario & FiltroLoja & " AND P2.[Composição] = 0 AND P2.[Data Venda] = P.[Data Venda]) '" & CDate(DataUmComp).ToShortTimeString & " a 00:00', "
+                    ComandoSQL = ComandoSQL & "(SELECT COUNT(DISTINCT(P2.[Código Cliente])) FROM [Produto] P2 INNER JOIN [Clientes] C2 ON P2.[Código Cliente] = C2.[Código Cliente] AND P2.[Loja Cliente] = C2.[Loja] WHERE CONVERT(CHAR(8),P2.[Data/Hora Venda], 108) >= " & UsarCLS.Formata_Texto_Dados(CDate(DataUmComp).ToLongTimeString) & " AND CONVERT(CHAR(8),P2.[Data/Hora Venda], 108) <= " & UsarCLS.Formata_Texto_Dados("23:59:59") & FiltroSetor & FiltroFuncionario & FiltroLoja & " AND P2.[Composição] = 0 AND P2.[Data Venda] = P.[Data Venda]) '" & CDate(DataUmComp).ToShortTimeString & " a 00:00', "
                 End If
 
                 Try
@@ -188,9 +188,11 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
                 ComandoSQL = ComandoSQL & vbTab & "C.[Nome Tipo Funcionário], "
             End If
 
-            ' P.[Loja] is always grouped, so even with chkLoja off there is one row per store per
-            ' day. The store columns are just not shown.
-            ComandoSQL = ComandoSQL & vbTab & "P.[Loja], "
+            ' P.[Loja] is grouped only with chkLoja on, so with it off there is one row per day
+            ' for all the chosen stores.
+            If Me.chkLoja.Checked = True Then
+                ComandoSQL = ComandoSQL & vbTab & "P.[Loja], "
+            End If
             ComandoSQL = ComandoSQL & "    P.[Data Venda]"
 
             UsarCLS.GravaArquivoTexto("C:\Ms\Sellerionet\Comando.txt", ComandoSQL)
