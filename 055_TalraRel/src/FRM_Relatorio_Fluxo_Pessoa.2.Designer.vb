@@ -1612,7 +1612,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
 		Me.Col2030_2100.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
 		Me.Col2030_2100.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
 		Me.Col2030_2100.Visible = True
-		Me.Col2030_2100.VisibleIndex = 48
+		Me.Col2030_2100.VisibleIndex = 42
 		'
 		'Col2100_2130
 		'
@@ -1637,7 +1637,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
 		Me.Col2100_2130.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
 		Me.Col2100_2130.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
 		Me.Col2100_2130.Visible = True
-		Me.Col2100_2130.VisibleIndex = 49
+		Me.Col2100_2130.VisibleIndex = 43
 		'
 		'Col2130_2200
 		'
@@ -1662,7 +1662,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
 		Me.Col2130_2200.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
 		Me.Col2130_2200.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
 		Me.Col2130_2200.Visible = True
-		Me.Col2130_2200.VisibleIndex = 42
+		Me.Col2130_2200.VisibleIndex = 44
 		'
 		'Col2200_2230
 		'
@@ -1687,7 +1687,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
 		Me.Col2200_2230.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
 		Me.Col2200_2230.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
 		Me.Col2200_2230.Visible = True
-		Me.Col2200_2230.VisibleIndex = 43
+		Me.Col2200_2230.VisibleIndex = 45
 		'
 		'Col2230_2300
 		'
@@ -1712,7 +1712,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
 		Me.Col2230_2300.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
 		Me.Col2230_2300.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
 		Me.Col2230_2300.Visible = True
-		Me.Col2230_2300.VisibleIndex = 44
+		Me.Col2230_2300.VisibleIndex = 46
 		'
 		'Col2300_2330
 		'
@@ -1737,7 +1737,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
 		Me.Col2300_2330.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
 		Me.Col2300_2330.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
 		Me.Col2300_2330.Visible = True
-		Me.Col2300_2330.VisibleIndex = 45
+		Me.Col2300_2330.VisibleIndex = 47
 		'
 		'Col2330_0000
 		'
@@ -1762,7 +1762,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
 		Me.Col2330_0000.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
 		Me.Col2330_0000.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
 		Me.Col2330_0000.Visible = True
-		Me.Col2330_0000.VisibleIndex = 46
+		Me.Col2330_0000.VisibleIndex = 48
 		'
 		'ColTotalDia
 		'
@@ -1784,7 +1784,7 @@ Partial Class FRM_Relatorio_Fluxo_Pessoa
 		Me.ColTotalDia.OptionsColumn.ReadOnly = True
 		Me.ColTotalDia.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
 		Me.ColTotalDia.Visible = True
-		Me.ColTotalDia.VisibleIndex = 47
+		Me.ColTotalDia.VisibleIndex = 49
 		'
 		'RepositoryItemCalcEdit2
 		'
