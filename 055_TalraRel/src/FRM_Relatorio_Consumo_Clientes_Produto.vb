@@ -259,6 +259,8 @@ Public Class FRM_Relatorio_Consumo_Clientes_Produto
 
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
             PrintRelatorioFRM = True
 

@@ -390,6 +390,8 @@ Public Class FRM_Relatorio_Contas_Canceladas
 
             objPrinter.CreateDocument()
             objPrinter.ShowPreviewDialog()
+            objPrinter.PrintingSystem.Dispose()
+            objPrinter.Dispose()
 
             PrintRelatorio = True
 

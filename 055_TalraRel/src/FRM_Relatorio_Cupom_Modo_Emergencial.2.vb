@@ -298,6 +298,8 @@ Partial Public Class FRM_Relatorio_Cupom_Modo_Emergencial
             PStream.Margins.Top = 110
             PStream.CreateDocument()
             PStream.ShowPreviewDialog()
+            PStream.PrintingSystem.Dispose()
+            PStream.Dispose()
             'retorno da funcção
             PrintRelatorioFRM = True
         Catch ex As Exception

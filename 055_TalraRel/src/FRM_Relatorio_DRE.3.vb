@@ -105,6 +105,8 @@ Partial Public Class FRM_Relatorio_DRE
             link1.CreateDocument()
 
             link1.ShowPreviewDialog()
+            link1.PrintingSystem.Dispose()
+            link1.Dispose()
             ' True is returned only after the preview dialog has been shown without an exception.
             ImprimeRelatorio = True
 

@@ -363,6 +363,8 @@ Partial Public Class FRM_Relatorio_Faturamento_Periodo
             Link.PrintingSystem.ShowMarginsWarning = False
             Link.CreateDocument()
             Link.ShowPreviewDialog()
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
 
             PrintFaturamento = True
         Catch ex As Exception

@@ -258,6 +258,8 @@ Public Class FRM_Relatorio_Fechamento_Recebido
             link.Margins.Top = 110
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
             PrintRelatorio = True
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)

@@ -335,6 +335,8 @@ Partial Public Class FRM_Relatorio_Fechamento_Recebidos_Detalhes
 
             psRel.CreateDocument()
             psRel.ShowPreviewDialog()
+            psRel.PrintingSystem.Dispose()
+            psRel.Dispose()
 
             PrintRelatorio = True
 

@@ -333,6 +333,8 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
             PSLink1.CreateDocument()
 
             PSLink1.ShowPreviewDialog()
+            PSLink1.PrintingSystem.Dispose()
+            PSLink1.Dispose()
 
             PrintRelatorioFRM = True
 
