@@ -252,7 +252,7 @@ Public Class FRM_Relatorio_Fechamento_Recebido
             footer.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim ph As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
             Figura = PictureBox1.Image
-            link.PageHeaderFooter = gr
+            link.PageHeaderFooter = ph
             ' Margins leave room for the drawn header (110) and footer (70).
             link.Margins.Bottom = 70
             link.Margins.Top = 110
