@@ -395,6 +395,7 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
                 UsarCLS.MontaMsgBox("Lista sem dados !", 1, UsarCLS.paf_nome)
             End If
         Catch ex As Exception
+            UsarCLS.MontaMsgBox(ex.Message, 1, UsarCLS.paf_nome)
         End Try
     End Sub
 
@@ -406,6 +407,7 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
                 UsarCLS.MontaMsgBox("Lista sem dados !", 1, UsarCLS.paf_nome)
             End If
         Catch ex As Exception
+            UsarCLS.MontaMsgBox(ex.Message, 1, UsarCLS.paf_nome)
         End Try
     End Sub
 
@@ -417,6 +419,7 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
                 UsarCLS.MontaMsgBox("Lista sem dados !", 1, UsarCLS.paf_nome)
             End If
         Catch ex As Exception
+            UsarCLS.MontaMsgBox(ex.Message, 1, UsarCLS.paf_nome)
         End Try
     End Sub
 
