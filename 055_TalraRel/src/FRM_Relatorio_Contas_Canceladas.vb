@@ -408,10 +408,14 @@ Public Class FRM_Relatorio_Contas_Canceladas
 
     End Function
 
+    Private FocoInicialDado As Boolean = False
+
     Private Sub FRM_RelatorioProdutosCancelados_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
 
         Try
 
+            If FocoInicialDado Then Exit Sub
+            FocoInicialDado = True
             txtDataInicio.Focus()
 
         Catch ex As Exception

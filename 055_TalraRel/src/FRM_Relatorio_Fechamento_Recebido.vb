@@ -268,11 +268,15 @@ Public Class FRM_Relatorio_Fechamento_Recebido
             Me.Cursor = Cursors.Default
         End Try
     End Function
+    Private FocoInicialDado As Boolean = False
+
     ''' <summary>
-    ''' Runs on every repaint, so focus returns to the start date each time the form redraws.
+    ''' Acts on the first paint only, so focus starts on the start date when the form is shown.
     ''' </summary>
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
+            If FocoInicialDado Then Exit Sub
+            FocoInicialDado = True
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

@@ -348,10 +348,14 @@ Partial Public Class FRM_Relatorio_Fechamento_Recebidos_Detalhes
         End Try
 
     End Function
+    Private FocoInicialDado As Boolean = False
+
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            ' This runs on every repaint, so focus returns to the start date each time the form is
-            ' painted.
+            ' Acts on the first paint only, so focus starts on the start date when the form is
+            ' painted first.
+            If FocoInicialDado Then Exit Sub
+            FocoInicialDado = True
             Me.txtDataInicio.Focus()
         Catch ex As Exception
         End Try
