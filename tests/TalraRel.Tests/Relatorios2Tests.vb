@@ -386,6 +386,21 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 39 with the NFC-e data option off: filtering leaves the six NFC-e columns hidden
+    <Fact>
+    Public Sub Relatorio39ContasCanceladasSemNFCe()
+        Ambiente.Consulta("INSERT INTO [Contas Canceladas] ([Data Caixa], [Período], [Nº Caixa], [Operador], [Nº Cupom], [Motivo], [Data/Hora Cancelamento], [Mesa], [Valor], [Loja], [Automatico]) VALUES ('" & Dia & "', 'NOITE', 9332, 'TESTE REL2 CAIXA', 93240, 'TESTE REL2 ERRO', '" & Dia & " 22:10', 8, 12, 1, 0)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Contas_Canceladas)("39",
+            Sub(t)
+                CType(Tela.Membro(t, "chkIncluirDadosNFCe"), DevExpress.XtraEditors.CheckEdit).Checked = False
+                Filtra(t, CDate(Dia), CDate(Dia))
+                For Each coluna In {"ColSerieNFCe", "ColNumeroNFCe", "ColChaveNFCe", "ColProtocoloNFCe", "ColStatusNFCe", "ColMotivoNFCe"}
+                    Assert.False(CType(Tela.Membro(t, coluna), DevExpress.XtraGrid.Columns.GridColumn).Visible, coluna)
+                Next
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Report 54, Produtos por Atendente: what each attendant sold in the period, not the
     ' parts of a composed product
     <Fact>
