@@ -487,6 +487,23 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 64 again: a customer who buys after 23:30 counts in the day's last half hour
+    <Fact>
+    Public Sub Relatorio64FluxoDePessoasUltimaMeiaHora()
+        Const Dia64 As String = "2027-03-14"
+        Configuracoes.Config.Config_Geral_Sodexho = True
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Nome Setor Empresa], [Nome Tipo Funcionário]) VALUES (993364, 1, 'TESTE REL3 FUNCIONARIO 993364', 'TESTE REL3 PRODUCAO', 'TESTE REL3 OPERARIO')")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Loja], [Data Caixa], [Data Venda], [Data/Hora Venda], [Composição], [Código Cliente], [Loja Cliente], [Preço], [Quantidade]) VALUES (993364, 'TESTE REL3 MARMITA', 1, '" & Dia64 & "', '" & Dia64 & "', '" & Dia64 & " 23:40', 0, 993364, 1, 18, 1)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Fluxo_Pessoa)("64",
+            Sub(t)
+                Filtra(t, CDate(Dia64), CDate(Dia64))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Assert.Equal(1, vista.DataRowCount)
+                Assert.Equal(1, CInt(vista.GetRowCellValue(0, "23:30 a 00:00")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Report 68, Movimentação de Cofre: the store's safe count of the day, with no till left
     ' open on or before it
     <Fact>
