@@ -20,6 +20,7 @@ Imports System.Math
 Public Class FRM_Relatorio_Movimentacao_Financeira
     Inherits DevExpress.XtraEditors.XtraForm
     Dim PodeFechar As Boolean ' variavel que diz se o formlario pode ser fechado '
+    Dim FocoInicialFeito As Boolean
 
     Dim DS_2 As New DataSet
     Dim Table As New DataTable
@@ -70,7 +71,10 @@ Public Class FRM_Relatorio_Movimentacao_Financeira
             Loja = IIf(cbLoja.SelectedValue Is Nothing, ComCLS.ConfigLojaPadrao, FuncoesDados.Formata_Numerico_Dados(cbLoja.SelectedValue))
 
             ' If the accounts fail to load, the form still opens with an empty account list.
-            If Not PreencheComboBox(cbConta, "Execute Seleciona_Contas_Deposito " & FuncoesDados.Formata_Numerico_Dados(Loja), "Nome Conta", "Código Conta") Then Return True
+            If Not PreencheComboBox(cbConta, "Execute Seleciona_Contas_Deposito " & FuncoesDados.Formata_Numerico_Dados(Loja), "Nome Conta", "Código Conta") Then
+                Me.Cursor = System.Windows.Forms.Cursors.Default
+                Return True
+            End If
 
             If cbConta.Items.Count > 0 Then
                 cbConta.SelectedIndex = 0
@@ -656,8 +660,11 @@ Public Class FRM_Relatorio_Movimentacao_Financeira
 
         Try
 
-            ' Focus returns to the start date every time the form repaints.
-            txtDataInicio.Focus()
+            ' Focus goes to the start date on the first repaint only.
+            If Not FocoInicialFeito Then
+                FocoInicialFeito = True
+                txtDataInicio.Focus()
+            End If
 
         Catch ex As Exception
 
