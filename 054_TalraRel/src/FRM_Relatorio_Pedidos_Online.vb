@@ -362,10 +362,10 @@ Public Class FRM_Relatorio_Pedidos_Online
 
             'titulo
             If Not Licenca_Multilojas Then
-                TituloRelatorio = "Produtos por Operador"
+                TituloRelatorio = "Pedidos Online"
             Else
                 ' Replace turns "LJ01-03" into " Loja:01-03" after the title.
-                TituloRelatorio = "Produtos por Operador" & Replace(ArmazenaLojaExporta, "LJ", " Loja:")
+                TituloRelatorio = "Pedidos Online" & Replace(ArmazenaLojaExporta, "LJ", " Loja:")
             End If
 
             AddHandler rptLink1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
@@ -395,6 +395,9 @@ Public Class FRM_Relatorio_Pedidos_Online
 
             rptLink1.ShowPreviewDialog()
 
+            rptLink1.PrintingSystem.Dispose()
+            rptLink1.Dispose()
+
             ret = True
 
             '-------------------------------------------------------------------------------------------------
@@ -414,8 +417,12 @@ Public Class FRM_Relatorio_Pedidos_Online
 #Region "painel"
 
 
+    Private FocoInicialFeito As Boolean = False
+
     Private Sub FRM_RelatorioFaturamento_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            If FocoInicialFeito Then Exit Try
+            FocoInicialFeito = True
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try
