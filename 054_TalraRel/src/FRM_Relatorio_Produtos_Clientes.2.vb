@@ -10,6 +10,8 @@ Imports ClassesMisterChefNet.Configuracoes
 Partial Public Class FRM_Relatorio_Produtos_Clientes
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private FocoInicialDefinido As Boolean = False
+
 
     ''' <summary>
     ''' Registers the skin assembly before FrmLoad builds the controls. If FrmLoad reports failure,
@@ -416,6 +418,8 @@ Partial Public Class FRM_Relatorio_Produtos_Clientes
             link1.CreateDocument()
 
             link1.ShowPreviewDialog()
+            link1.Dispose()
+            ps.Dispose()
 
             retorno = True
         Catch ex As Exception
@@ -428,7 +432,10 @@ Partial Public Class FRM_Relatorio_Produtos_Clientes
 
     Private Sub FRM_RelatorioFaturamento_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Me.Paint
         Try
-            LimpaeFoco(txtDataInicio, False)
+            If Not FocoInicialDefinido Then
+                FocoInicialDefinido = True
+                LimpaeFoco(txtDataInicio, False)
+            End If
 
         Catch ex As Exception
 
