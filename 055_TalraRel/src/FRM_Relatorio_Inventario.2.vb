@@ -319,6 +319,8 @@ Partial Public Class FRM_Relatorio_Inventario
             link1.CreateDocument()
             ' Show the report's preview.
             link1.ShowPreviewDialog()
+            link1.PrintingSystem.Dispose()
+            link1.Dispose()
             PrintRelatorioFRM = True
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
@@ -329,10 +331,11 @@ Partial Public Class FRM_Relatorio_Inventario
     End Function
 
     ''' <summary>
-    ''' This runs on every repaint, not only once, and each time sends focus to the start date.
+    ''' This runs on the first paint only and sends focus to the start date.
     ''' </summary>
     Private Sub FRM_RelatorioProdutosCMV_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCMV_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
 
