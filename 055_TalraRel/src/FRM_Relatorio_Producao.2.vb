@@ -433,6 +433,8 @@ Partial Public Class FRM_Relatorio_Producao
             ' are assigned before this call.
             printableComponentLink1.CreateDocument()
             printableComponentLink1.ShowPreviewDialog()
+            printableComponentLink1.PrintingSystem.Dispose()
+            printableComponentLink1.Dispose()
             PrintRelatorio = True
 
         Catch ex As Exception
@@ -446,7 +448,7 @@ Partial Public Class FRM_Relatorio_Producao
 
     Private Sub FRM_RelatorioProdutosCMV_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCMV_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
 
