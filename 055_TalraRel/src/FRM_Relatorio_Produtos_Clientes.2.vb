@@ -367,6 +367,8 @@ Partial Public Class FRM_Relatorio_Produtos_Clientes
             link1.PrintingSystem.ShowMarginsWarning = False
             link1.CreateDocument()
             link1.ShowPreviewDialog()
+            link1.PrintingSystem.Dispose()
+            link1.Dispose()
             FrmImprime = True
 
         Catch ex As Exception
@@ -380,6 +382,7 @@ Partial Public Class FRM_Relatorio_Produtos_Clientes
 
     Private Sub FRM_RelatorioFaturamento_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioFaturamento_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try
