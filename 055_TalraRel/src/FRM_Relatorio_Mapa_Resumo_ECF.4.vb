@@ -179,6 +179,8 @@ Partial Public Class FRM_Relatorio_Mapa_Resumo_ECF
             compositeLink.CreateDocument()
             ' The preview is modal, so the result becomes True only after the user closes it.
             compositeLink.ShowPreviewDialog()
+            compositeLink.Dispose()
+            printSystem.Dispose()
             ImprimeRelatorio = True
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -188,11 +190,11 @@ Partial Public Class FRM_Relatorio_Mapa_Resumo_ECF
     End Function
 
     ''' <summary>
-    ''' Paint is raised on every repaint, so LimpaeFoco runs each time the form is redrawn, not only
-    ''' once.
+    ''' LimpaeFoco runs on the first paint only; the handler then unhooks itself.
     ''' </summary>
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComissoes_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
 
