@@ -296,10 +296,11 @@ Public Class FRM_Relatorio_Produto_Vendido_Empresa
     End Function
 
     ''' <summary>
-    ''' This runs on every repaint, so focus returns to the start date whenever the form repaints.
+    ''' This runs on the first paint only and sends focus to the start date.
     ''' </summary>
     Private Sub FRM_RelatorioProdutosVendidos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosVendidos_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch Ex As Exception
         End Try
