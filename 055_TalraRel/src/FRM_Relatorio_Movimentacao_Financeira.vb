@@ -55,7 +55,8 @@ Public Class FRM_Relatorio_Movimentacao_Financeira
                                  "Seleciona_Contas_Deposito " & _
                                  Formata_Numerico_Dados(cbLoja.SelectedValue), "Nome Conta", "Código Conta") = False Then
                 ' A failed account load still returns True, so the form stays open with no account
-                ' selected.
+                ' selected, and with the normal cursor.
+                Me.Cursor = Cursors.Default
                 Return True
             End If
 
@@ -593,10 +594,11 @@ Public Class FRM_Relatorio_Movimentacao_Financeira
     End Sub
 
     ''' <summary>
-    ''' Runs on every repaint, so focus returns to the start date whenever the form is redrawn.
+    ''' Runs on the first repaint only and sends focus to the start date.
     ''' </summary>
     Private Sub FRM_RelatorioFaturamento_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
+            RemoveHandler MyBase.Paint, AddressOf FRM_RelatorioFaturamento_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try
