@@ -46,7 +46,9 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
             LimpaTxtTela()
 
             If File.Exists(UsarCLS.Config_Geral_Logo_Caminho) Then
-                PictureBox1.Image = Image.FromFile(UsarCLS.Config_Geral_Logo_Caminho)
+                Using imgLogo As Image = Image.FromFile(UsarCLS.Config_Geral_Logo_Caminho)
+                    PictureBox1.Image = New Bitmap(imgLogo)
+                End Using
             End If
 
             txtDataFim.Enabled = False
@@ -551,6 +553,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
 
     Private Sub FRM_RelatorioProdutosVendidos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosVendidos_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
 
