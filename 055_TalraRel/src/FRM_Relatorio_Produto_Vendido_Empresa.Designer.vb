@@ -581,7 +581,7 @@ Partial Class FRM_Relatorio_Produto_Vendido_Empresa
         Me.ColProduto.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.[Default]
         Me.ColProduto.SummaryItem.DisplayFormat = "{0:n2}"
         Me.ColProduto.SummaryItem.FieldName = "Cheque"
-        Me.ColProduto.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Me.ColProduto.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.None
         Me.ColProduto.Visible = True
         Me.ColProduto.VisibleIndex = 1
         Me.ColProduto.Width = 266

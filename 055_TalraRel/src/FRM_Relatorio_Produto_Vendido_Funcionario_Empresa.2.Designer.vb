@@ -655,7 +655,7 @@ Partial Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
         Me.ColNomeProduto.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Equals
         Me.ColNomeProduto.SummaryItem.DisplayFormat = "{0:n2}"
         Me.ColNomeProduto.SummaryItem.FieldName = "Cheque"
-        Me.ColNomeProduto.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Me.ColNomeProduto.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.None
         Me.ColNomeProduto.Visible = True
         Me.ColNomeProduto.VisibleIndex = 3
         Me.ColNomeProduto.Width = 241
