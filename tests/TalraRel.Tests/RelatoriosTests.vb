@@ -229,6 +229,30 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 66 with the subgroup list sorted by name the other way round and one subgroup
+    ' unticked: only the ticked subgroup's sales are listed
+    <Fact>
+    Public Sub Relatorio66SubgrupoDesmarcadoNaGradeOrdenada()
+        For Each subgrupo In {"TESTE I32 BEBIDAS", "TESTE I32 SALGADOS"}
+            Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Descrição], [Grupo], [Loja]) VALUES ('" & subgrupo & "', 'SUBGRUPO', 1)")
+        Next
+        For Each venda In {"'TESTE I32 SUCO', 'TESTE I32 BEBIDAS'", "'TESTE I32 PASTEL', 'TESTE I32 SALGADOS'"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Subgrupo], [Quantidade], [Hora], [Preço], [Loja], [Data Venda], [Data Caixa], [Composição]) VALUES (993266, " & venda & ", 1, 12, 1, 1, '" & Dia & "', '" & Dia & "', 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Produto_Por_Hora)("66",
+            Sub(t)
+                CType(Tela.Membro(t, "chkPorQuantidade"), RadioButton).Checked = True
+                Dim subgrupos = CType(Tela.Membro(t, "GridViewSubgrupos"), GridView)
+                subgrupos.Columns("Subgrupo").SortOrder = DevExpress.Data.ColumnSortOrder.Descending
+                Dim bebidas = Enumerable.Range(0, subgrupos.RowCount).Single(Function(i) CStr(subgrupos.GetRowCellValue(i, "Subgrupo")) = "TESTE I32 BEBIDAS")
+                Assert.NotEqual(bebidas, subgrupos.GetDataSourceRowIndex(bebidas))
+                subgrupos.SetRowCellValue(bebidas, "colCheck", False)
+                Filtra(t, CDate(Dia), CDate(Dia), "btnFiltrar")
+                Assert.Equal({"TESTE I32 PASTEL"}, Coluna(t, "GridView2", "Nome Produto").Where(Function(n) n.StartsWith("TESTE I32")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Report 8, Taxa de Franquia (listed with the multi-store licence, whose store list
     ' starts on this store): the store's sales of the period (not the parts of products, not other
     ' days) beside its franchise fees
