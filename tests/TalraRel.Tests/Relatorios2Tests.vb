@@ -134,6 +134,30 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 84 with the subgroup list sorted by name the other way round and one subgroup
+    ' unticked: only the ticked subgroup's happy-hour sales are listed
+    <Fact>
+    Public Sub Relatorio84SubgrupoDesmarcadoNaGradeOrdenada()
+        For Each subgrupo In {"TESTE REL2 CERVEJAS", "TESTE REL2 CHOPES"}
+            Ambiente.Consulta("INSERT INTO [Grupo Subgrupo] ([Descrição], [Grupo], [Loja]) VALUES ('" & subgrupo & "', 'SUBGRUPO', 1)")
+        Next
+        For Each venda In {"'TESTE REL2 LONG NECK', 'TESTE REL2 CERVEJAS'", "'TESTE REL2 CHOPE', 'TESTE REL2 CHOPES'"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Subgrupo], [Loja], [Data Caixa], [Data Venda], [Composição], [Preço], [Quantidade], [Hora], [ProdutoHappyHour]) VALUES (993284, " & venda & ", 1, '" & Dia & "', '" & Dia & "', 0, 8, 1, 18, '1')")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_ProdutoHappyHour_Por_Hora)("84",
+            Sub(t)
+                Dim subgrupos = CType(Tela.Membro(t, "GridViewSubgrupos"), GridView)
+                subgrupos.Columns("Subgrupo").SortOrder = DevExpress.Data.ColumnSortOrder.Descending
+                Dim cervejas = Enumerable.Range(0, subgrupos.RowCount).Single(Function(i) CStr(subgrupos.GetRowCellValue(i, "Subgrupo")) = "TESTE REL2 CERVEJAS")
+                Assert.NotEqual(cervejas, subgrupos.GetDataSourceRowIndex(cervejas))
+                subgrupos.SetRowCellValue(cervejas, "colCheck", False)
+                Filtra(t, CDate(Dia), CDate(Dia), "btnFiltrar")
+                Assert.Single(Linhas(t, "GridView2", "Nome Produto", "TESTE REL2 CHOPE"))
+                Assert.Empty(Linhas(t, "GridView2", "Nome Produto", "TESTE REL2 LONG NECK"))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Report 83, Produtos Vendidos por Setor: the quantities sold in the period by the
     ' checked sectors; not those of a sector unchecked on the screen
     <Fact>
