@@ -352,6 +352,8 @@ Partial Public Class FRM_Relatorio_Giro_Mesas
 
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
             Return True
 
@@ -369,10 +371,11 @@ Partial Public Class FRM_Relatorio_Giro_Mesas
 #Region " Marcar Todos "
 
     ''' <summary>
-    ''' Every repaint of the form moves focus back to the start date.
+    ''' The first paint of the form moves focus to the start date.
     ''' </summary>
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComissoes_Paint
             txtDataInicio.Focus()
         Catch Errorsistema As Exception
 
