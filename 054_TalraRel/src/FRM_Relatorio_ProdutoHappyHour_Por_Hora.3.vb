@@ -74,6 +74,8 @@ Partial Public Class FRM_Relatorio_ProdutoHappyHour_Por_Hora
             pcl.CreateDocument()
 
             pcl.ShowPreviewDialog()
+            pcl.PrintingSystem.Dispose()
+            pcl.Dispose()
 
 
             PrintRelatorioFRM = True
@@ -93,10 +95,12 @@ Partial Public Class FRM_Relatorio_ProdutoHappyHour_Por_Hora
 #Region "Events"
 
     ''' <summary>
-    ''' This runs on every repaint, so it must stay cheap. Any error it raises is ignored.
+    ''' This runs on the first paint only and sends focus to the start date. Any error it raises
+    ''' is ignored.
     ''' </summary>
     Private Sub FRM_RelatorioProdutosVendidos_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosVendidos_Paint
 
             LimpaeFoco(txtDataInicio, False)
 
