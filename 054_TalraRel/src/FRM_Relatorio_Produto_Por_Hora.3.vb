@@ -52,6 +52,8 @@ Partial Public Class FRM_Relatorio_Produto_Por_Hora
             ' they are read while pages are built.
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.Dispose()
+            NewEvent.Dispose()
             PrintRelatorioFRM = True
             Exit Function
         Catch ex As Exception
@@ -67,6 +69,7 @@ Partial Public Class FRM_Relatorio_Produto_Por_Hora
 
     Private Sub FRM_RelatorioProdutosVendidos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosVendidos_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
 
