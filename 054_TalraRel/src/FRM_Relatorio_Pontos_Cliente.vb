@@ -173,6 +173,8 @@ Public Class FRM_Relatorio_Pontos_Cliente
             ' The document must be built before the preview opens, or the preview has no pages.
             pc.CreateDocument()
             pc.ShowPreviewDialog()
+            pc.PrintingSystem.Dispose()
+            pc.Dispose()
             PrintRelatorio = True
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)

@@ -528,6 +528,8 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
             printLink1.Margins.Left = 5
             printLink1.CreateDocument()
             printLink1.ShowPreviewDialog()
+            printLink1.PrintingSystem.Dispose()
+            printLink1.Dispose()
             PrintRelatorioFRM = True
         Catch ex As Exception
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)

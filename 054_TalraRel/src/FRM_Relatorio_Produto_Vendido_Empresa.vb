@@ -266,6 +266,8 @@ Public Class FRM_Relatorio_Produto_Vendido_Empresa
             Link.Margins.Left = 5
             Link.CreateDocument()
             Link.ShowPreviewDialog()
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
 
             PrintRelatorioFRM = True
 

@@ -355,6 +355,8 @@ Partial Public Class FRM_Relatorio_Produtos_Atendente
             Link.PrintingSystem.ShowMarginsWarning = False
             Link.CreateDocument()
             Link.ShowPreviewDialog()
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
             r = True
         Catch ex As Exception
             MontaMsgErro(ex.Message, True)
