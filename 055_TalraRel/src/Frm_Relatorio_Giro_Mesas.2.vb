@@ -307,6 +307,8 @@ Partial Public Class FRM_Relatorio_Giro_Mesas
             ' The document must be created before the preview can show it.
             Link.CreateDocument()
             Link.ShowPreviewDialog()
+            Link.Dispose()
+            PrintSys.Dispose()
 
             PrintRelatorio80Coluna = True
         Catch ex As Exception
@@ -321,10 +323,11 @@ Partial Public Class FRM_Relatorio_Giro_Mesas
 #Region "Foca campo Data Inicio"
 
     ''' <summary>
-    ''' Runs on every repaint, so focus returns to the start date each time the form is redrawn.
+    ''' Runs on the first paint only and sends focus to the start date.
     ''' </summary>
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComissoes_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try
