@@ -539,6 +539,8 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
             Link.Margins.Top = 110
             Link.CreateDocument()
             Link.ShowPreviewDialog()
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
 
             MontaResult = True
         Catch ex As Exception

@@ -286,6 +286,8 @@ Public Class FRM_Relatorio_Produto_Vendido_Empresa
             link.Margins.Top = 110
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
             PrintRelatorioFRM = True
         Catch Ex As Exception
             UsarCLS.MontaMsgErro(Ex.Message, True)
