@@ -458,7 +458,8 @@ Partial Public Class FRM_Relatorio_Vendas_Produtos_e_Adicionais
 #Region "MENU & COLUNA"
     Private Sub FRM_RelatorioFaturamento_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Try
-
+            ' Runs on the first repaint only, so later redraws leave focus where the user put it.
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioFaturamento_Paint
             LimpaeFoco(txtDataInicio)
         Catch ex As Exception
 
