@@ -328,11 +328,12 @@ Partial Public Class FRM_Relatorio_Reducao_Z
 
 #Region "Seleciona Loja"
     ''' <summary>
-    ''' This runs on every repaint, so focus goes back to the start date each time the form is
-    ''' painted.
+    ''' This runs on the first repaint only, so focus starts on the start date and later
+    ''' redraws leave it where it is.
     ''' </summary>
     Private Sub FRM_RelatorioComissoes_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComissoes_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
 

@@ -455,6 +455,7 @@ Partial Public Class FRM_Relatorio_Saida_Almoxarifado
 
     Private Sub FRM_RelatorioProdutosCMV_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCMV_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try

@@ -432,7 +432,7 @@ Partial Public Class FRM_Relatorio_Sangrias
 
     Private Sub FRM_RelatorioDescontos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioDescontos_Paint
             LimpaeFoco(txtDataInicio, False)
 
         Catch

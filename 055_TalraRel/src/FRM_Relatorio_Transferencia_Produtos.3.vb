@@ -315,6 +315,7 @@ Partial Public Class FRM_Relatorio_Transferencia_Produtos
 
     Private Sub FRM_RelatorioProdutosCancelados_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCancelados_Paint
             txtDataInicio.Focus()
         Catch Ex As Exception
         End Try

@@ -431,6 +431,7 @@ Partial Public Class FRM_Relatorio_Vendas_Produtos_e_Adicionais
 #Region "Não alterar"
     Private Sub FRM_RelatorioFaturamento_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioFaturamento_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
 

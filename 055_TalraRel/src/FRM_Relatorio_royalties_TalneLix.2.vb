@@ -311,6 +311,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
 
     Private Sub FRM_Relatorio_royalties_TalneLix_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_Relatorio_royalties_TalneLix_Paint
             cbMesA.Focus()
         Catch ex As Exception
         End Try
