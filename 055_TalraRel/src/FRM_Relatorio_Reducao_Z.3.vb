@@ -295,7 +295,7 @@ Partial Public Class FRM_Relatorio_Reducao_Z
             link1 = New PrintableComponentLink(ps)
 
             link1.Component = Me.GridControl2
-            FuncoesDados.TituloRelatorio = "Fechamentos Recebidos"
+            FuncoesDados.TituloRelatorio = "Redução Z"
             ' These shared values must be set before CreateDocument, which raises the page header
             ' event that reads them.
             FuncoesDados.arzDataUmRelatorio = txtDataInicio.Text
