@@ -27,7 +27,7 @@ Partial Public Class FRM_Relatorios
 
             GridControl1.Focus()
 
-            If GridView2.RowCount <> 0 Then GridView2.SetFocusedValue(0)
+            If GridView2.RowCount <> 0 Then GridView2.FocusedRowHandle = 0
         Catch ex As Exception
 
         End Try
