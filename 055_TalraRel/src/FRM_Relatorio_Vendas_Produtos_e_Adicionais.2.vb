@@ -664,7 +664,7 @@ Partial Public Class FRM_Relatorio_Vendas_Produtos_e_Adicionais
 
             ' Every group starts unmarked; Marcado is cast to bit so the grid shows it as a
             ' checkbox.
-            If (Not GridLoadModulo(UsarCLS.ConexaoDados, gcGrupo, "SELECT DISTINCT [Grupo], CAST (0 as Bit) as [Marcado] FROM [Estoque] WHERE ([Produto Composto] = 0) OR ([Produto Composto] = 1 AND [Processado] = 1) AND [Grupo] <> ''", UsarCLS.TemWEB)) Then
+            If (Not GridLoadModulo(UsarCLS.ConexaoDados, gcGrupo, "SELECT DISTINCT [Grupo], CAST (0 as Bit) as [Marcado] FROM [Estoque] WHERE (([Produto Composto] = 0) OR ([Produto Composto] = 1 AND [Processado] = 1)) AND [Grupo] <> ''", UsarCLS.TemWEB)) Then
                 GrupoCarrega = False
                 Exit Function
             End If
