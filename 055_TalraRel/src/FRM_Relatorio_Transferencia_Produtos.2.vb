@@ -698,7 +698,7 @@ Partial Public Class FRM_Relatorio_Transferencia_Produtos
         Me.ColQtde.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.True
         Me.ColQtde.OptionsColumn.ReadOnly = True
         Me.ColQtde.SummaryItem.DisplayFormat = "Total: {0:n3}"
-        Me.ColQtde.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Count
+        Me.ColQtde.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
         Me.ColQtde.Visible = True
         Me.ColQtde.VisibleIndex = 3
         Me.ColQtde.Width = 72
