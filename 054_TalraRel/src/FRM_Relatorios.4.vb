@@ -49,6 +49,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioComissoes
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "3"
                     If ComCLS.acessoConfirma("FATURAMENTO", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -57,6 +58,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioFaturamento
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "4"
                     If ComCLS.acessoConfirma("RESUMO DE MOVIMENTO", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -65,6 +67,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioResumoMovimento
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "5"
                     If ComCLS.acessoConfirma("BALANCETE", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -73,6 +76,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioBalancete
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "6"
                     If ComCLS.acessoConfirma("FLUXO DE CAIXA", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -81,6 +85,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Fluxo_Caixa
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "7"
                     If ComCLS.acessoConfirma("VENDAS POR TERMINAL", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -89,6 +94,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioProdutosVendidosTerminais
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "8"
                     If ComCLS.acessoConfirma("TAXA DE FRANQUIA", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -97,6 +103,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioTaxaFranquia
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "9"
                     If ComCLS.acessoConfirma("PRODUTOS CANCELADOS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -105,6 +112,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioProdutosCancelados
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "10"
                     If ComCLS.acessoConfirma("MOVIMENTAÇÃO FINANCEIRA", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -113,11 +121,13 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Movimentacao_Financeira
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "11"
                     ' This case opens its form without calling acessoConfirma in this method.
                     Dim relatorio As New FRM_RelatoriodeErros
                     relatorio.ShowDialog()
+                    relatorio.Dispose()
                 Case "12"
                     If ComCLS.acessoConfirma("CMV", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
                         MsgBox("Acesso negado !", MsgBoxStyle.Exclamation, paf_nome)
@@ -125,6 +135,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioProdutosCMV
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "13"
                     If ComCLS.acessoConfirma("GASTOS COM INSUMOS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -133,6 +144,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioProdutosInsumos
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "14"
                     If ComCLS.acessoConfirma("ACOMPANHAMENTO GERAL DA CASA", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -141,6 +153,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioProdutoAcompanhamento
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "15"
                     If ComCLS.acessoConfirma("COMPRAS DE PRODUTOS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -149,6 +162,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioComprasProdutos
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "16"
                     If ComCLS.acessoConfirma("COMPRAS DIÁRIAS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -157,6 +171,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioComprasProdutosDiarias
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "17"
                     If ComCLS.acessoConfirma("PREÇO MÉDIO DE COMPRA", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -165,6 +180,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioComprasPrecoMedio
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "18"
                     If ComCLS.acessoConfirma("COMPRAS MENSAIS DE FORNECEDORES", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -173,6 +189,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioComprasFornecedoresMensal
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "19"
                     If ComCLS.acessoConfirma("COMPRAS MENSAIS DE PRODUTOS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -181,6 +198,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioComprasProdutosMensal
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "20"
                     If ComCLS.acessoConfirma("PEDIDOS ENTREGUES POR DATA", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -189,6 +207,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioComprasProdutosPedidoEntregue
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "21"
@@ -198,6 +217,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioContasaPagar
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "22"
                     If ComCLS.acessoConfirma("CONTAS A PAGAR MENSAL", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -206,6 +226,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioContasaPagarMensal
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "23"
                     If ComCLS.acessoConfirma("ESTOQUE GERAL", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -214,11 +235,13 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioEstoqueGeral
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "24"
                     ' Opens without an acessoConfirma call in this method.
                     Dim relatorio As New FRM_RelatorioCardapio
                     relatorio.ShowDialog()
+                    relatorio.Dispose()
                 Case "25"
                     If ComCLS.acessoConfirma("PRODUTOS COMPOSTOS E PROCESSADOS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
                         MsgBox("Acesso negado !", MsgBoxStyle.Exclamation, paf_nome)
@@ -226,11 +249,13 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioComposicoes
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "26"
                     ' Opens without an acessoConfirma call in this method.
                     Dim relatorio As New FRM_RelatorioObservacoes
                     relatorio.ShowDialog()
+                    relatorio.Dispose()
                 Case "27"
                     If ComCLS.acessoConfirma("LISTAGEM DE CORTESIAS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
                         MsgBox("Acesso negado !", MsgBoxStyle.Exclamation, paf_nome)
@@ -242,6 +267,7 @@ Partial Public Class FRM_Relatorios
                         ' closed.
                         relatorio.TipoRelatorio = "CORTESIAS"
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "28"
                     If ComCLS.acessoConfirma("LISTAGEM DE ASSINADAS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -253,6 +279,7 @@ Partial Public Class FRM_Relatorios
                         ' ASSINADAS" permission checked above.
                         relatorio.TipoRelatorio = "ASSINADAS"
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "29"
                     If ComCLS.acessoConfirma("CONSUMO DE CLIENTES", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -261,6 +288,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioConsumoClientes
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "30"
@@ -270,6 +298,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioProdutosSetor
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "31"
@@ -279,6 +308,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioDescontos
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "32"
@@ -288,6 +318,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Sangrias
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "33"
                     ' Report 33 checks the same "CONSUMO DE CLIENTES" permission as reports 29 and
@@ -299,6 +330,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Consumo_Clientes_Produto
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "34"
                     If ComCLS.acessoConfirma("PONTOS DE FRANQUIAS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -307,6 +339,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Listagem_Pontos_Franquias
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "35"
@@ -321,6 +354,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioTemposEntrega
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "37"
                     If ComCLS.acessoConfirma("COMPARATIVO DE CONTAS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -329,6 +363,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioContasaPagarComparativo
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "38"
                     If ComCLS.acessoConfirma("PEDIDOS REIMPRESSOS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -337,6 +372,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Reimpressao_Pedidos
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "39"
                     If ComCLS.acessoConfirma("CONTAS CANCELADAS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -345,6 +381,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Contas_Canceladas
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "40"
                     If ComCLS.acessoConfirma("SAÍDAS DE ALMOXARIFADO", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -353,6 +390,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Saida_Almoxarifado
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "41"
                     If ComCLS.acessoConfirma("LISTAGEM DE INVENTÁRIO", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -361,6 +399,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Inventario
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "42"
                     If ComCLS.acessoConfirma("TRANSFERÊNCIA DE ESTOQUE ENTRE LOJAS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -369,6 +408,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Transferencia_Estoque_Lojas
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "43"
                     If ComCLS.acessoConfirma("TRANSFERÊNCIA ENTRE ESTOQUES", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -377,6 +417,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Transferencia_Entre_Estoque
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "44"
                     If ComCLS.acessoConfirma("DIFERENÇAS DE CAIXA", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -385,6 +426,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Diferencas_Caixa
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "45"
                     ' This permission name differs from report 55's "ANÁLISE DE PRODUTO", even
@@ -395,6 +437,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Analise_Produto
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "46"
                     If ComCLS.acessoConfirma("CRÉDITOS DE PROMOTER", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -403,6 +446,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Creditos_Promoter
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "47"
@@ -412,6 +456,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Estoque_Auxiliar
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "48"
@@ -421,6 +466,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Giro_Mesas
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "49"
@@ -430,6 +476,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Faturamento_Periodo
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "50"
@@ -439,6 +486,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Fechamento_Recebidos_Detalhes
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "51"
@@ -448,6 +496,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Pontos_Cliente
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "52"
@@ -457,6 +506,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Cheques_Recebidos
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "53"
                     If ComCLS.acessoConfirma("PRODUCAO DE PRODUTOS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -465,6 +515,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Producao
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "54"
@@ -474,6 +525,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Produtos_Atendente
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "55"
@@ -493,6 +545,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Cupom_Modo_Emergencial
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "57"
@@ -502,6 +555,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Listagem_Plano_Conta
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "58"
                     If ComCLS.acessoConfirma("LISTAGEM DE FORNECEDORES", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -510,6 +564,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Listagem_Fornecedor
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "59"
                     If ComCLS.acessoConfirma("LISTAGEM DE MOTIVOS DE CANCELAMENTO", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -518,6 +573,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Listagem_Motivo_Cancelamento
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
 
                     End If
                 Case "60"
@@ -527,6 +583,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Listagem_Funcionario
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "61"
@@ -536,6 +593,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Produto_Vendido_Data
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "62"
                     If ComCLS.acessoConfirma("RELATORIO TOTAL REFEICAO", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -544,6 +602,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Produto_Vendido_Empresa
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "63"
                     If ComCLS.acessoConfirma("RELATORIO CONSUMO FUNCIONARIO POR EMPRESA", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -552,6 +611,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "64"
                     If ComCLS.acessoConfirma("RELATORIO FLUXO DE PESSOAS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -560,6 +620,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Fluxo_Pessoa
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "65"
@@ -571,6 +632,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Cupom_ECF_NFD
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "66"
@@ -580,6 +642,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Produto_Por_Hora
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "67"
@@ -589,6 +652,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Mapa_Resumo_ECF
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "68"
@@ -614,6 +678,7 @@ Partial Public Class FRM_Relatorios
                         ' after this line would only take effect once the form had already been
                         ' closed.
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "69"
@@ -623,6 +688,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Transferencia_Produtos
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "70"
@@ -632,6 +698,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_DRE
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "71"
@@ -643,6 +710,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Produtos_Clientes
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "72"
@@ -652,6 +720,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Reducao_Z
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "73"
@@ -663,6 +732,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_royalties_TalneLix
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "74"
                     If ComCLS.acessoConfirma("VENDA DE PRODUTOS E ADICIONAIS", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -671,6 +741,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Vendas_Produtos_e_Adicionais
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "75"
@@ -680,6 +751,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioDescidaProdutos
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "76"
@@ -689,6 +761,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Folha_de_Inventario
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "77"
@@ -700,6 +773,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_RelatorioVendaAliquotaEfetiva
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "78"
@@ -709,6 +783,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_ListageNumeroIDentificacao
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "79"
@@ -718,6 +793,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_ComodatoConsignacao_EmAtraso
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "80"
@@ -727,6 +803,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Comodato_Consignacao_Atraso
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "81"
@@ -736,6 +813,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Venda_Sintetica
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "82"
@@ -745,15 +823,18 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Combos_Vendidos
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
 
                 Case "83"
                     ' Reports 83 and 84 open without an acessoConfirma call in this method.
                     Dim relatorio As New FRM_RelatorioProdutosVendidosPorSetor
                     relatorio.ShowDialog()
+                    relatorio.Dispose()
                 Case "84"
                     Dim relatorio As New FRM_Relatorio_ProdutoHappyHour_Por_Hora
                     relatorio.ShowDialog()
+                    relatorio.Dispose()
 
                 Case "85"
                     ' Same argument pair as reports 35 and 86, with no acessoConfirma call in this
@@ -768,12 +849,15 @@ Partial Public Class FRM_Relatorios
                     ' Reports 87, 88 and 89 open without an acessoConfirma call in this method.
                     Dim relatorio As New FRM_Relatorio_Registro_Analitico_Movimento_Diario
                     relatorio.ShowDialog()
+                    relatorio.Dispose()
                 Case "88"
                     Dim relatorio As New FRM_Ato_COTEPE_ICMS_35_2005
                     relatorio.ShowDialog()
+                    relatorio.Dispose()
                 Case "89"
                     Dim relatorio As New FRM_Relatorio_FidelidadeWeb
                     relatorio.ShowDialog()
+                    relatorio.Dispose()
 
                 Case "90"
                     ' When Config.Licenca_Debito_Automatico is False, nothing happens and no
@@ -790,6 +874,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Pedidos_Online
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "92"
                     If ComCLS.acessoConfirma("CONSUMO DE CLIENTES DETALHADO", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
@@ -798,6 +883,7 @@ Partial Public Class FRM_Relatorios
                     Else
                         Dim relatorio As New FRM_Relatorio_Consumo_Clientes_Detalhado
                         relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
             End Select
         Catch ex As Exception
