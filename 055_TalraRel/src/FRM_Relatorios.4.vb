@@ -41,6 +41,7 @@ Partial Public Class FRM_Relatorios
                     ' and reusing the name in every branch does not clash.
                     Dim FORM As New FRM_RelatorioProdutosVendidos
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "2"
 
@@ -51,6 +52,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioComissoes
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "3"
 
@@ -61,6 +63,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioFaturamento
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "4"
 
@@ -71,6 +74,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioResumoMovimento
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "5"
 
@@ -81,6 +85,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioBalancete
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "6"
 
@@ -91,6 +96,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Fluxo_Caixa
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "7"
 
@@ -101,6 +107,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioProdutosVendidosTerminais
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "8"
 
@@ -111,6 +118,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioTaxaFranquia
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "9"
 
@@ -121,6 +129,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioProdutosCancelados
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "10"
 
@@ -132,6 +141,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Movimentacao_Financeira
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "11"
 
@@ -139,6 +149,7 @@ Partial Public Class FRM_Relatorios
                     ' right is checked here before they are shown.
                     Dim FORM As New FRM_RelatoriodeErros
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "12"
 
@@ -150,6 +161,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioProdutosCMV
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "13"
 
@@ -160,6 +172,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioProdutosInsumos
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "14"
 
@@ -170,6 +183,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioProdutoAcompanhamento
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "15"
 
@@ -180,6 +194,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioComprasProdutos
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "16"
 
@@ -190,6 +205,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioComprasProdutosDiarias
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "17"
 
@@ -200,6 +216,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioComprasPrecoMedio
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
 
                 Case "18"
@@ -211,6 +228,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioComprasFornecedoresMensal
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "19"
 
@@ -221,6 +239,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioComprasProdutosMensal
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "20"
 
@@ -231,6 +250,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioComprasProdutosPedidoEntregue
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "21"
 
@@ -241,6 +261,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioContasaPagar
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "22"
 
@@ -251,6 +272,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioContasaPagarMensal
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "23"
 
@@ -261,11 +283,13 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioEstoqueGeral
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "24"
 
                     Dim FORM As New FRM_RelatorioCardapio
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "25"
 
@@ -276,11 +300,13 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioComposicoes
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "26"
 
                     Dim FORM As New FRM_RelatorioObservacoes
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "27"
 
@@ -296,6 +322,7 @@ Partial Public Class FRM_Relatorios
                     ' closed.
                     FORM.TipoRelatorio = "CORTESIAS"
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "28"
 
@@ -307,6 +334,7 @@ Partial Public Class FRM_Relatorios
                     Dim FORM As New FRM_RelatorioCortesiasAssinadas
                     FORM.TipoRelatorio = "ASSINADAS"
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "29"
 
@@ -317,6 +345,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioConsumoClientes
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "30"
 
@@ -327,6 +356,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioProdutosSetor
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "31"
 
@@ -337,6 +367,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioDescontos
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "32"
 
@@ -347,6 +378,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Sangrias
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "33"
 
@@ -360,6 +392,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Consumo_Clientes_Produto
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "34"
 
@@ -370,6 +403,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Listagem_Pontos_Franquias
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "35"
 
@@ -386,6 +420,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioTemposEntrega
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "37"
 
@@ -396,6 +431,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_RelatorioContasaPagarComparativo
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "38"
 
@@ -406,6 +442,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Reimpressao_Pedidos
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "39"
 
@@ -416,6 +453,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Contas_Canceladas
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "40"
 
@@ -426,6 +464,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Saida_Almoxarifado
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "41"
 
@@ -436,6 +475,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Inventario
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "42"
 
@@ -446,6 +486,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Transferencia_Estoque_Lojas
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "43"
 
@@ -456,6 +497,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Transferencia_Entre_Estoque
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "44"
 
@@ -466,6 +508,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Diferencas_Caixa
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "45"
 
@@ -476,6 +519,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Analise_Produto
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "46"
 
@@ -486,6 +530,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Creditos_Promoter
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "47"
 
@@ -496,6 +541,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Estoque_Auxiliar
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "48"
 
@@ -506,6 +552,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Giro_Mesas
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "49"
 
@@ -516,6 +563,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Faturamento_Periodo
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "50"
 
@@ -526,6 +574,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Fechamento_Recebidos_Detalhes
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "51"
 
@@ -536,6 +585,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Pontos_Cliente
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "52"
 
@@ -546,6 +596,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Cheques_Recebidos
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "53"
 
@@ -556,6 +607,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Producao
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "54"
 
@@ -566,6 +618,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Produtos_Atendente
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "55"
 
@@ -587,6 +640,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Cupom_Modo_Emergencial
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "57"
 
@@ -597,6 +651,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Listagem_Plano_Conta
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "58"
 
@@ -607,6 +662,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Listagem_Fornecedor
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "59"
 
@@ -617,6 +673,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Listagem_Motivo_Cancelamento
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "60"
 
@@ -627,6 +684,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Listagem_Funcionario
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
 
                 Case "61"
@@ -638,6 +696,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Produto_Vendido_Data
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "62"
 
@@ -648,6 +707,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Produto_Vendido_Empresa
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "63"
 
@@ -658,6 +718,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "64"
 
@@ -668,6 +729,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Fluxo_Pessoa
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "65"
 
@@ -680,6 +742,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Cupom_ECF_NFD
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "66"
 
@@ -690,6 +753,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Produto_Por_Hora
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "67"
 
@@ -700,6 +764,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Mapa_Resumo_ECF
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "68"
 
@@ -717,6 +782,7 @@ Partial Public Class FRM_Relatorios
                     FORM.arzUPT = UsarCLS.Retorno2
                     FORM.arzDLT = UsarCLS.Retorno3
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "69"
 
@@ -727,6 +793,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Transferencia_Produtos
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "70"
 
@@ -737,6 +804,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_DRE
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "71"
 
@@ -747,6 +815,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Produtos_Clientes
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "72"
 
@@ -757,6 +826,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Reducao_Z
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "73"
 
@@ -769,6 +839,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_royalties_TalneLix
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
                 Case "74"
 
@@ -779,6 +850,7 @@ Partial Public Class FRM_Relatorios
 
                     Dim FORM As New FRM_Relatorio_Vendas_Produtos_e_Adicionais
                     FORM.ShowDialog()
+                    FORM.Dispose()
 
             End Select
 
