@@ -710,6 +710,23 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 74, group choice: a plain (not composite) product with a blank group gives no empty
+    ' group to tick; a named group is listed
+    <Fact>
+    Public Sub Relatorio74GrupoEmBrancoNaoListado()
+        For Each produto In {"993276, 1, 'TESTE REL2 AGUA', ''", "993277, 1, 'TESTE REL2 SUCO', 'TESTE REL2 BEBIDAS'"}
+            Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Grupo], [Produto Composto]) VALUES (" & produto & ", 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Vendas_Produtos_e_Adicionais)("74",
+            Sub(t)
+                CType(Tela.Membro(t, "chkGrupoSelect"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Application.DoEvents()
+                Assert.Single(Linhas(t, "GridViewGrupos", "Grupo", "TESTE REL2 BEBIDAS"))
+                Assert.Empty(Linhas(t, "GridViewGrupos", "Grupo", ""))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Report 79, Clientes com Devolução em Atraso: the customer of a loan order returned after
     ' the agreed day, with the days late; not one returned in time
     <Fact>
