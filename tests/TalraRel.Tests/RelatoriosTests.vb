@@ -96,6 +96,21 @@ Public Class RelatoriosTests
         Return relogio
     End Function
 
+    ' The list opens on its first row and leaves every report's group, number and name as listed
+    <Fact>
+    Public Sub ListaAbreNaPrimeiraLinhaSemMudarOsRelatorios()
+        Dim lista As New FRM_Relatorios
+        lista.Show()
+        Try
+            Application.DoEvents()
+            Dim tabela = CType(Tela.Membro(lista, "DataSet_Relatorios"), Data.DataSet).Tables(0)
+            Assert.DoesNotContain("0", tabela.Rows.Cast(Of Data.DataRow)().SelectMany(Function(r) r.ItemArray).Select(Function(v) CStr(v)))
+            Assert.Equal(0, CType(Tela.Membro(lista, "GridView2"), GridView).FocusedRowHandle)
+        Finally
+            lista.Close()
+        End Try
+    End Sub
+
     ' Report 1, Venda de Produtos (Grupo, Subgrupo e Fornecedor): the seeded day's sales
     ' by group, without their parts, and Exportar ▸ Excel writes them to the .xls chosen
     <Fact>
