@@ -866,6 +866,24 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 69: the quantity footer adds up the quantities moved, not the rows
+    <Fact>
+    Public Sub Relatorio69TotalDaQuantidadeSomaAsQuantidades()
+        For Each quantidade In {"2", "0.5"}
+            Ambiente.Consulta("INSERT INTO [Transferencia Mesa] ([Quantidade], [Preço], [Nome Produto], [Código Produto], [Loja], [Data Caixa]) VALUES (" & quantidade & ", 7.5, 'TESTE I32 REFRIGERANTE', 993269, 1, '" & Dia & "')")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Transferencia_Produtos)("69",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim soma = Enumerable.Range(0, vista.DataRowCount).Sum(Function(i) CDec(vista.GetRowCellValue(i, "Quantidade")))
+                Assert.True(soma >= 2.5D)
+                Dim coluna = CType(Tela.Membro(t, "ColQtde"), DevExpress.XtraGrid.Columns.GridColumn)
+                Assert.Equal("Total: " & soma.ToString("n3"), coluna.SummaryText)
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Report 44, Diferenças de Caixa: the store's register differences of the period, with
     ' what the system held and what was counted at the closing
     <Fact>
