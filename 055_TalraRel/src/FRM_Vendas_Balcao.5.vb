@@ -441,6 +441,10 @@ Partial Public Class FRM_Vendas_Balcao
                     ' is reported as not confirmed.
                     If System.IO.File.Exists(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF) = True Then Kill(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF)
                     UsarTEF.Nao_Confirma_TEF(TipoTef, "", "")
+                    UsarTEF.Limpa_Arquivos_TEF(TipoTef)
+                    Desbloqueia()
+                    txtInputDado.Focus()
+                    Exit Function
                 End If
                 System.Threading.Thread.Sleep(500)
                 UsarTEF.Confirma_TEF(True, TipoTef, "", "")

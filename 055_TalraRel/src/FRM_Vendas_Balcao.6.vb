@@ -80,6 +80,10 @@ Partial Public Class FRM_Vendas_Balcao
                         focoAplicativo("SelleRioNet")
                         MsgBox(UsarTEF.Resposta_Negativa_TEF, MsgBoxStyle.Information, "TEF")
                     End If
+                    UsarTEF.Limpa_Arquivos_TEF(TipoTef)
+                    Desbloqueia()
+                    LimpaeFoco(txtInputDado, False)
+                    Exit Function
                 End If
                 Sleep(500)
                 UsarTEF.Confirma_TEF(True, TipoTef, "", "")
