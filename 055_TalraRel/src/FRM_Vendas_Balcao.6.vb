@@ -462,6 +462,7 @@ Partial Public Class FRM_Vendas_Balcao
             End If
             TelaVisualizaCupons(Tela, True)
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             LimpaeFoco(txtInputDado, False)
         End Try
