@@ -99,6 +99,7 @@ Partial Public Class FRM_Vendas_Balcao
             End If
             LimpaeFoco(txtInputDado, False)
         Catch ex As Exception ' catches all exceptions
+            Me.Show()
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
         End Try
