@@ -22,8 +22,9 @@ Partial Public Class FRM_Vendas_Balcao
 
     Private Sub TelaEvitaErroTouch()
         Try
-            Dim NewFrm As New Frm_Balcao_Touch_Evita_Erro
-            NewFrm.ShowDialog()
+            Using NewFrm As New Frm_Balcao_Touch_Evita_Erro
+                NewFrm.ShowDialog()
+            End Using
 
         Catch ex As Exception
         End Try
