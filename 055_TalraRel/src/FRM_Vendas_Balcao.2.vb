@@ -17,6 +17,11 @@ Partial Public Class FRM_Vendas_Balcao
                 Exit Sub
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
+            AllowClose = True
+            UsarCLS.FrmVenda = Nothing
+            Timer1.Enabled = False
+            Me.Close()
         End Try
     End Sub
 
