@@ -154,6 +154,26 @@ Public Class Vendas4Tests
         Assert.Equal(1, itens)
     End Sub
 
+    ' The counter sale's maximum quantity counts what the sale already holds: with a maximum
+    ' of 2, a second unit of the first product is sold and a third is refused with the warning
+    <Fact>
+    Public Sub BalcaoRecusaQuantidadeAlemDaMaximaJaLancada()
+        Ambiente.Consulta("UPDATE [Estoque] SET [Quantidade Venda] = 2 WHERE [Código Produto] = " & Produto1)
+        Dim mensagens = Balcao(Sub(t)
+                                   For vez = 1 To 2
+                                       CType(Membro(t, "txtInputDado"), Control).Text = CStr(Produto1)
+                                       t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
+                                       t.AnalisaEnter(False)
+                                       Application.DoEvents()
+                                       t.AnalisaEnter(False)
+                                       Application.DoEvents()
+                                   Next
+                               End Sub)
+        Dim soma = Ambiente.Consulta("SELECT SUM([Quantidade]) FROM [Movimentação] WHERE [Código Produto] = " & Produto1)
+        Assert.True(CDbl(soma.Rows(0)(0)) = 2, soma.Rows(0)(0).ToString() & ": " & String.Join(" / ", mensagens))
+        Assert.Contains(mensagens, Function(m) m.Contains("Quantidade lançada supera a quantidade máxima permitida."))
+    End Sub
+
     ' At the table screen, the table's number, Transferência (F7), the destination and
     ' Enter open the transfer screen; "Transfere" (all items) and OK, confirmed, move both items
     <Fact>
