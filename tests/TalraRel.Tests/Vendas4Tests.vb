@@ -174,6 +174,25 @@ Public Class Vendas4Tests
         Assert.Contains(mensagens, Function(m) m.Contains("Quantidade lançada supera a quantidade máxima permitida."))
     End Sub
 
+    ' The same maximum on a shortcut key that sells without a quantity: with a maximum of 1 and
+    ' one unit already on the sale, the key's default unit is refused with the warning
+    <Fact>
+    Public Sub BalcaoAtalhoSemQuantidadeRecusaAlemDaMaxima()
+        Ambiente.Consulta("UPDATE [Estoque] SET [Quantidade Venda] = 1, [Tecla Terminal] = 'Q' WHERE [Código Produto] = " & Produto1)
+        Dim mensagens = Balcao(Sub(t)
+                                   Config.Config_Vendas_Atalho_Sem_Quantidade = True
+                                   Try
+                                       t.GetType().GetMethod("AnalisaTeclaAtalho", Flags).Invoke(t, {"Q"})
+                                       Application.DoEvents()
+                                   Finally
+                                       Config.Config_Vendas_Atalho_Sem_Quantidade = False
+                                   End Try
+                               End Sub)
+        Dim soma = Ambiente.Consulta("SELECT SUM([Quantidade]) FROM [Movimentação] WHERE [Código Produto] = " & Produto1)
+        Assert.True(CDbl(soma.Rows(0)(0)) = 1, soma.Rows(0)(0).ToString() & ": " & String.Join(" / ", mensagens))
+        Assert.Contains(mensagens, Function(m) m.Contains("Quantidade lançada supera a quantidade máxima permitida."))
+    End Sub
+
     ' At the table screen, the table's number, Transferência (F7), the destination and
     ' Enter open the transfer screen; "Transfere" (all items) and OK, confirmed, move both items
     <Fact>
