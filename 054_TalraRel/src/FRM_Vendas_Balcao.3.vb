@@ -437,9 +437,11 @@ Partial Public Class FRM_Vendas_Balcao
             ArmazenaPrecoECF = ""
 
 
-            ' Removes the picture of the last product so it does not stay on screen for the next
-            ' code.
+            ' Removes and releases the picture of the last product so it does not stay on screen
+            ' for the next code.
+            Dim imagemAnterior As Drawing.Image = PctProduto.Image
             PctProduto.Image = Nothing
+            If imagemAnterior IsNot Nothing Then imagemAnterior.Dispose()
             ArmazenaPrecoECF = ""
 
         Catch ex As Exception
