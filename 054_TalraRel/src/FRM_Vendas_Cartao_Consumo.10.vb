@@ -355,18 +355,16 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                         AnalisaEnter(False)
                     Else
                         ArmazenaCodigo = txtInputDado.Text
-                        ' With no quantity typed, the sale is 1 unit and the maximum-quantity
-                        ' check is skipped.
+                        ' With no quantity typed, the sale is 1 unit.
                         If ArmazenaQuantidade = "" Then
                             ArmazenaQuantidade = "1"
-                        Else
+                        End If
                             'parte nova para verificação da quantidade em sistema
                             sql = ""
                             mensagem = ""
                             Dim soma As Double = 0
-                            ' A maximum of 0 or less means no limit. An empty maximum makes CDbl
-                            ' throw, and the error is logged.
-                            If CDbl(ArmazenaQtdeMaxima) > 0 Then
+                            ' A maximum of 0 or less, or an empty one, means no limit.
+                            If CDbl2(ArmazenaQtdeMaxima) > 0 Then
                                 sql = "SELECT "
                                 sql &= vbTab & "SUM([Quantidade]) AS soma "
                                 sql &= "FROM "
@@ -399,7 +397,6 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                                     End If
                                 End If
                             End If
-                        End If
 
                         If VendeItemProduto(True, True, False, 0, "", Nothing, "", False, Nothing) = False Then
                             AnalisaTeclaAtalho = False
