@@ -159,7 +159,7 @@ PerguntaCartao: Dim cartao As String = InputBox("Iniciar com cartão nº...", "T
             Timer2.Interval = 1000
             Timer2.Enabled = True
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
         End Try
 
     End Sub
