@@ -567,9 +567,10 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             UsarTEF.Limpa_Arquivos_TEF(TipoTef)
 
             ' Same wait as in VerificaTEFADM. Or evaluates both sides, so Verifica_GP_Ativo is
-            ' called on every pass.
+            ' called on every pass, with a short pause that lets the screen repaint.
             Do Until UsarTEF.Verifica_GP_Ativo(TipoTef) Or (InStr(UCase(UsarTEF.Aplicativo_TEF), "SITEF") <> 0)
-
+                Application.DoEvents()
+                System.Threading.Thread.Sleep(100)
             Loop
 
             If Not UsarTEF.Funcao_Cancela_TEF(CDec(Cancela_Cupom_Valor), _
@@ -632,13 +633,17 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                     UsarCLS.Config_Perifericos_Numero_ECF) = False Then
 
                     ' The receipt is the intpos file named after the TEF terminal in the response
-                    ' folder. It is deleted after a failed print before Nao_Confirma_TEF runs.
+                    ' folder. It is deleted after a failed print before Nao_Confirma_TEF runs, and
+                    ' the cancellation ends without Confirma_TEF.
                     If My.Computer.FileSystem.FileExists(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF) Then
                         Kill(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF)
                     End If
 
                     UsarTEF.Nao_Confirma_TEF(TipoTef, "", "")
-
+                    UsarTEF.Limpa_Arquivos_TEF(TipoTef)
+                    Desbloqueia()
+                    txtInputDado.Focus()
+                    Exit Function
 
                 End If
 
@@ -716,10 +721,11 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
             UsarTEF.Limpa_Arquivos_TEF(TipoTef)
 
-            ' This loop holds the UI thread. It exits only when Verifica_GP_Ativo returns True or
-            ' Aplicativo_TEF contains "SITEF" in any letter case.
+            ' This loop pauses between checks and lets the screen repaint. It exits only when
+            ' Verifica_GP_Ativo returns True or Aplicativo_TEF contains "SITEF" in any letter case.
             Do Until UsarTEF.Verifica_GP_Ativo(TipoTef) OrElse (InStr(UCase(UsarTEF.Aplicativo_TEF), "SITEF") <> 0)
-
+                Application.DoEvents()
+                System.Threading.Thread.Sleep(100)
             Loop
 
             If Not UsarTEF.Funcao_ADM_TEF(TipoTef) Then
