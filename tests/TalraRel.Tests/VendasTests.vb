@@ -168,6 +168,21 @@ Public Class VendasTests
         Assert.Equal("Mesa", prompt)
     End Sub
 
+    ' A product with a per-table maximum of 2 (its sale quantity): with 1 already on the
+    ' table, 2 more are refused with the maximum's warning, as the table would hold 3
+    <Fact>
+    Public Sub MesaRecusaQuantidadeAcimaDaMaximaDaMesa()
+        Ambiente.Consulta("UPDATE [Estoque] SET [Quantidade Venda] = 2 WHERE [Código Produto] = " & Produto1)
+        Dim mensagens = MesaAbre(Sub(t, digita)
+                                     digita(CStr(Mesa))
+                                     digita(CStr(Produto1))
+                                     digita("2")
+                                 End Sub)
+        Dim quantidade = Ambiente.Consulta("SELECT SUM([Quantidade]) FROM [Movimentação] WHERE [MESA] = " & Mesa & " AND [Código Produto] = " & Produto1).Rows(0)(0)
+        Assert.True(mensagens.Any(Function(m) m.Contains("Quantidade lançada supera a quantidade máxima permitida.")), String.Join(" / ", mensagens))
+        Assert.Equal(1D, CDec(quantidade))
+    End Sub
+
     ' The table's check (F4, the people count, Enter) printed on the till printer (its
     ' spool file, which the print manager sends to the printer) and the table closed
     <Fact>
