@@ -485,7 +485,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                             precoVenda = If(String.IsNullOrWhiteSpace(ComCLS.Retorno1), 0D, Convert.ToDecimal(ComCLS.Retorno1))
                             estoqueOnLineHappyHour = If(String.IsNullOrWhiteSpace(ComCLS.Retorno2), False, Convert.ToBoolean(ComCLS.Retorno2))
 
-                            usar_Cobrar_Servico = CBool2(ComCLS.Retorno3)
+                            usar_Cobrar_Servico = Config_Vendas_Cobrar_Servico And CBool2(ComCLS.Retorno3)
 
                             ' A percentage discount is taken from the bonus product's price; for
                             ' example, 50% of 20.00 gives 10.00. Otherwise PrecoDesconto is used
