@@ -110,10 +110,10 @@ Partial Public Class FRM_Vendas_Entrega
             ArmazenaVendaFracionada = ComCLS.Retorno16
             ArmazenaSubgrupo = ComCLS.Retorno17
             ArmazenaExigeObservacao = CBool2(ComCLS.Retorno18)
-            Dim ExibeAdicional As String = ComCLS.Retorno19
+            Dim ExibeAdicional As String = ComCLS.Retorno20
             ArmazenaPreco = ComCLS.Retorno15
-            Dim ExibeAdicionalCascata As Boolean = ComCLS.Retorno20
-            Dim NaoVenderAdicional As Boolean = ComCLS.Retorno21
+            Dim ExibeAdicionalCascata As Boolean = ComCLS.Retorno21
+            Dim NaoVenderAdicional As Boolean = ComCLS.Retorno22
             Dim PermitirAddObservacao As Boolean = ComCLS.Retorno22
             Dim ExibeListaAdicional As Boolean
             ExibeListaAdicional = IIf(FuncoesDados.CDbl2(ComCLS.Retorno23) > 0, True, False)
