@@ -338,10 +338,10 @@ Public Class ClsEntregaProgramada
                 msg &= "</n>"
             End If
             If txtBairro.Trim.Length Then
-                msg &= " - Bairro:" & txtBairro & "</n>"
+                msg &= " - Bairro:" & txtBairro
             End If
             If txtObs.Trim.Length Then
-                msg &= " - Obs. Entr:" & txtObs & "</n>"
+                msg &= " - Obs. Entr:" & txtObs
             End If
 
             If msg <> "" Then msg = ComCLS.ExpandidoECF(Config.Config_Perifericos_Modelo_ECF, msg, Chr(148), Chr(8), "C:\ms\dravedex\dravedex.ini", "")

@@ -1397,11 +1397,11 @@ NaoImprimieRotTroco:
                         StrCupomNF &= "</n>"
                     End If
                     If txtBairro.Text <> "" Then
-                        StrCupomNF = StrCupomNF & " - Bairro:" + txtBairro.Text + "</n>"
+                        StrCupomNF = StrCupomNF & " - Bairro:" + txtBairro.Text
                     End If
 
                     If txtObs.Text <> "" Then
-                        StrCupomNF = StrCupomNF & " - Obs. Entr:" + txtObs.Text + "</n>"
+                        StrCupomNF = StrCupomNF & " - Obs. Entr:" + txtObs.Text
                     End If
 
                     If StrCupomNF <> "" Then

@@ -844,9 +844,9 @@ Partial Public Class FRM_Vendas_Entrega
                 ecfSeguranca = ecfSeguranca & "</n>"
             End If
             'MONTA o bairro
-            If txtBairro.Text <> "" Then ecfSeguranca = ecfSeguranca & " - Bairro:" & txtBairro.Text & "</n>"
+            If txtBairro.Text <> "" Then ecfSeguranca = ecfSeguranca & " - Bairro:" & txtBairro.Text
             'MONTA Obs Entrega
-            If txtObs.Text <> "" Then ecfSeguranca = ecfSeguranca & " - Obs. Entr:" & txtObs.Text & "</n>"
+            If txtObs.Text <> "" Then ecfSeguranca = ecfSeguranca & " - Obs. Entr:" & txtObs.Text
 
             If ecfSeguranca <> "" Then
                 ecfSeguranca = ComCLS.ExpandidoECF(Configuracoes.Config.Config_Perifericos_Modelo_ECF, ecfSeguranca, Chr(148), Chr(8),

@@ -475,10 +475,10 @@ Partial Public Class FRM_Vendas_Entrega
                         EntraECF15 = EntraECF15 & "</n>"
                     End If
                     If txtBairro.Text <> "" Then
-                        EntraECF15 = EntraECF15 & " - Bairro:" & txtBairro.Text & "</n>"
+                        EntraECF15 = EntraECF15 & " - Bairro:" & txtBairro.Text
                     End If
                     If txtObs.Text <> "" Then
-                        EntraECF15 = EntraECF15 & " - Obs. Entr:" & txtObs.Text & "</n>"
+                        EntraECF15 = EntraECF15 & " - Obs. Entr:" & txtObs.Text
                     End If
                     If EntraECF15 <> "" Then
                         EntraECF15 = UsarCLS.ExpandidoECF(UsarCLS.Config_Perifericos_Modelo_ECF, EntraECF15, Chr(148), Chr(8))

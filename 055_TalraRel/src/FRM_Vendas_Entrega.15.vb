@@ -276,10 +276,10 @@ Partial Public Class FRM_Vendas_Entrega
                         If txtComplemento.Text <> "" Then rodape += "- " & txtComplemento.Text
                         rodape += "</n>"
                     End If
-                    ' Neighbourhood and delivery notes follow the closed address tag, and each
-                    ' adds its own closing tag.
-                    If txtBairro.Text <> "" Then rodape += " - Bairro:" & txtBairro.Text & "</n>"
-                    If txtObs.Text <> "" Then rodape += " - Obs. Entr:" & txtObs.Text & "</n>"
+                    ' Neighbourhood and delivery notes follow the closed address tag as plain text,
+                    ' with no closing tag of their own.
+                    If txtBairro.Text <> "" Then rodape += " - Bairro:" & txtBairro.Text
+                    If txtObs.Text <> "" Then rodape += " - Obs. Entr:" & txtObs.Text
 
                     If rodape <> "" Then rodape = UsarCLS.ExpandidoECF(UsarCLS.Config_Perifericos_Modelo_ECF, rodape, Chr(148), Chr(8))
 
