@@ -35,7 +35,7 @@ Partial Public Class FRM_Vendas_Entrega
             Dim FinalizaTerminal As Boolean
             ' FinalizaTerminal becomes True when the query returns any row. It decides later
             ' whether pending items are printed or the order is closed.
-            If UsarCLS.ProcuraCampos1("Código Produto", UsarCLS.ConexaoDados, "SELECT [Código Produto] FROM [Movimentação] WHERE [Mesa] = " & crtNumero(itemNumero) & " AND [Encerrado] = 0 OR [Impresso Pendente] = 1", False) Then
+            If UsarCLS.ProcuraCampos1("Código Produto", UsarCLS.ConexaoDados, "SELECT [Código Produto] FROM [Movimentação] WHERE [Mesa] = " & crtNumero(itemNumero) & " AND ([Encerrado] = 0 OR [Impresso Pendente] = 1)", False) Then
                 FinalizaTerminal = True
             Else
                 FinalizaTerminal = False
