@@ -163,6 +163,7 @@ Final:
                     PedidoDelete = False
                     GoTo Final
                 End If
+                PedidoDelete = True
             End If
 
 Final:
