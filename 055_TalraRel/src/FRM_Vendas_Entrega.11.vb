@@ -17,6 +17,7 @@ Partial Public Class FRM_Vendas_Entrega
     ''' </summary>
     Public Function VerificaTEFCancelamento(ByVal TipoTef As String) As Boolean
         Dim Tef_OK As Boolean = False
+        UsarTEF.Resposta_Negativa_TEF = Nullo
         Try
 
             ' Pending window messages are processed before the blocking wait below, so the screen
