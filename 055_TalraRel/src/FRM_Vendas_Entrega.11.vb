@@ -25,9 +25,13 @@ Partial Public Class FRM_Vendas_Entrega
             Application.DoEvents()
             UsarTEF.Limpa_Arquivos_TEF(TipoTef)
 
-            ' The UI thread spins here until Verifica_GP_Ativo reports true. When Aplicativo_TEF
-            ' contains "SITEF" in any letter case, the wait is skipped entirely.
-            Do : Loop Until UsarTEF.Verifica_GP_Ativo(TipoTef) OrElse InStr(UCase(UsarTEF.Aplicativo_TEF), "SITEF") <> 0
+            ' The UI thread waits here, checking every half second and keeping the screen
+            ' painted, until Verifica_GP_Ativo reports true. When Aplicativo_TEF contains "SITEF"
+            ' in any letter case, the wait is skipped entirely.
+            Do Until UsarTEF.Verifica_GP_Ativo(TipoTef) OrElse InStr(UCase(UsarTEF.Aplicativo_TEF), "SITEF") <> 0
+                Application.DoEvents()
+                Thread.Sleep(500)
+            Loop
 
             ' If the cancellation request fails, the function returns False without clearing the
             ' TEF files.
@@ -121,7 +125,10 @@ Partial Public Class FRM_Vendas_Entrega
             Application.DoEvents()
             UsarTEF.Limpa_Arquivos_TEF(TipoTef)
 
-            Do : Loop Until UsarTEF.Verifica_GP_Ativo(TipoTef) OrElse InStr(UCase(UsarTEF.Aplicativo_TEF), "SITEF") <> 0
+            Do Until UsarTEF.Verifica_GP_Ativo(TipoTef) OrElse InStr(UCase(UsarTEF.Aplicativo_TEF), "SITEF") <> 0
+                Application.DoEvents()
+                Thread.Sleep(500)
+            Loop
 
             If Not UsarTEF.Funcao_ADM_TEF(TipoTef) Then
                 Desbloqueia()
