@@ -77,10 +77,10 @@ Partial Public Class FRM_Vendas_Entrega
                         Kill(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF)
                     End If
                     UsarTEF.Nao_Confirma_TEF(TipoTef, "", "")
+                Else
+                    Thread.Sleep(500)
+                    UsarTEF.Confirma_TEF(True, TipoTef, "", "")
                 End If
-
-                Thread.Sleep(500)
-                UsarTEF.Confirma_TEF(True, TipoTef, "", "")
             Else
                 UsarTEF.Limpa_Arquivos_TEF(TipoTef)
                 Desbloqueia()
@@ -167,11 +167,11 @@ Partial Public Class FRM_Vendas_Entrega
                         Kill(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF)
                     End If
                     UsarTEF.Nao_Confirma_TEF(TipoTef, "", "")
+                Else
+                    Thread.Sleep(500)
+
+                    UsarTEF.Confirma_TEF(True, TipoTef, "", "")
                 End If
-
-                Thread.Sleep(500)
-
-                UsarTEF.Confirma_TEF(True, TipoTef, "", "")
             Else
                 UsarTEF.Limpa_Arquivos_TEF(TipoTef)
                 Desbloqueia()
