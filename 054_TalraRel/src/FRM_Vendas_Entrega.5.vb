@@ -138,7 +138,7 @@ Partial Public Class FRM_Vendas_Entrega
                 btnMenuBNF.DesbloqueiaMenu()
                 btnBNF_Receber.DesbloqueiaMenu(New BarShortcut(Keys.Control Or Keys.F3))
                 If Licenca_TEF Then
-                    btnBNF_TEF.DesbloqueiaMenu(New BarShortcut(Keys.Control Or Keys.F11))
+                    btnBNF_TEF.DesbloqueiaMenu(New BarShortcut(Keys.Control Or Keys.Shift Or Keys.F11))
                 End If
             End If
             ' When F5 closing is disallowed, both the normal and the delivery-driver receipt
