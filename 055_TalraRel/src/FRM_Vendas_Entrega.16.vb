@@ -226,7 +226,8 @@ Partial Public Class FRM_Vendas_Entrega
             Return True
 
         Catch ex As Exception
-
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         Finally
 
             LimpaeFoco(txtInputDado, False)
@@ -507,6 +508,8 @@ Partial Public Class FRM_Vendas_Entrega
             End If
 
         Catch ex As Exception
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
 
     End Sub
