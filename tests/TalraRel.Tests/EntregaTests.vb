@@ -143,6 +143,46 @@ Public Class EntregaTests
         End Try
     End Sub
 
+    ' A pizza sold at most twice per order: one entered, then two more in the same order. The
+    ' second entry passes the maximum with what the order holds, is refused with the warning and
+    ' the prompt asks for the quantity again
+    <Fact>
+    Public Sub QuantidadeMaximaContaOQueOPedidoJaTem()
+        Ambiente.Consulta("UPDATE [Estoque] SET [Quantidade Venda] = 2 WHERE [Código Produto] = 999011")
+        ComCLS.FrmVenda = "Entrega"
+        ' the operator's session on this terminal and the open register, as the start leaves them
+        Tela.Sessao()
+        Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE ENTREGA', '1', 29)")
+        Dim prompt As String = "", lancado As Decimal = 0
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_Vendas_Entrega)(Sub() FuncoesDados.FrmVendaEntrega(Nothing, False),
+                Sub(t)
+                    Try
+                        Dim ate = Date.Now.AddSeconds(20)
+                        While CType(Tela.Membro(t, "lblOperacoes"), Control).Text <> "Telefone" AndAlso Date.Now < ate
+                            Application.DoEvents()
+                            Threading.Thread.Sleep(50)
+                        End While
+                        Digita(t, "1133339901")    ' the customer
+                        Digita(t, "999011")        ' code
+                        Digita(t, Nothing)         ' quantity 1
+                        Digita(t, "999011")        ' the same pizza again
+                        Digita(t, "2")             ' 1 + 2, above the maximum of 2
+                        prompt = CType(Tela.Membro(t, "lblOperacoes"), Control).Text
+                        Dim soma = Ambiente.Consulta("SELECT SUM([Quantidade]) FROM [Movimentação] WHERE [Mesa] = " & (-CInt(Config.TerminalNumero)) & " AND [Código Produto] = 999011").Rows(0)(0)
+                        If Not IsDBNull(soma) Then lancado = CDec(soma)
+                    Finally
+                        t.GetType().GetField("AllowClose", Tela.Flags).SetValue(t, True)
+                    End Try
+                End Sub)
+            Assert.True(mensagens.Any(Function(m) m.Contains("supera a quantidade máxima")), String.Join(" / ", mensagens))
+            Assert.Equal("Quantidade", prompt)
+            Assert.Equal(1D, lancado)
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Código Produto] = 999011")
+        End Try
+    End Sub
+
     Private Shared Function Membro(ByVal o As Object, ByVal nome As String) As Object
         Return o.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
     End Function
