@@ -373,6 +373,7 @@ Public Class FRM_Listagem_Pontos_Franquias
 
     Private Sub FRM_Listagem_Pontos_Franquias_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_Listagem_Pontos_Franquias_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
 

@@ -321,6 +321,7 @@ Partial Public Class FRM_RelatorioBalancete
 
     Private Sub FRM_RelatorioBalancete_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioBalancete_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

@@ -409,6 +409,7 @@ SaiFunction:
 
     Private Sub FRM_RelatorioContasaPagar_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioContasaPagar_Paint
             If txtDataInicio.Visible = True Then
                 LimpaeFoco(txtDataInicio, False)
             Else

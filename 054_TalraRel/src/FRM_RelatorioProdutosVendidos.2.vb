@@ -380,11 +380,11 @@ Partial Public Class FRM_RelatorioProdutosVendidos
         End Try
     End Function
     ''' <summary>
-    ''' This runs on every repaint, so focus returns to the start date each time the form is
-    ''' painted.
+    ''' The first paint of the form moves focus to the start date.
     ''' </summary>
     Private Sub FRM_RelatorioProdutosVendidos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosVendidos_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

@@ -268,6 +268,7 @@ Public Class FRM_RelatorioProdutosVendidosPorSetor
 
     Private Sub FRM_RelatorioProdutosVendidosTerminais_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosVendidosTerminais_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
             Throw ex

@@ -197,6 +197,7 @@ Partial Public Class FRM_RelatorioVendaAliquotaEfetiva
 
     Private Sub FRM_RelatorioVendaAliquotaEfetiva_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioVendaAliquotaEfetiva_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

@@ -208,10 +208,11 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
     End Function
 
     ''' <summary>
-    ''' This runs on every repaint, not only when the form first opens.
+    ''' The first paint of the form moves focus to the product code.
     ''' </summary>
     Private Sub FRM_RelatorioProdutosCMV_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCMV_Paint
             LimpaeFoco(txtCodigo, False)
         Catch ex As Exception
 

@@ -251,6 +251,7 @@ Partial Public Class FRM_Relatorio_Combos_Vendidos
     End Function
     Private Sub FRM_RelatorioFaturamento_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioFaturamento_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try

@@ -216,6 +216,7 @@ Public Class FRM_Relatorio_FidelidadeWeb
 
     Private Sub FRM_Relatorio_FidelidadeWeb_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_Relatorio_FidelidadeWeb_Paint
             Call LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try

@@ -362,11 +362,11 @@ Public Class FRM_Relatorio_Registro_Analitico_Movimento_Diario
     End Function
 
     ''' <summary>
-    ''' This runs on every repaint, not just the first, and each time it moves focus back to the
-    ''' start date.
+    ''' The first paint of the form moves focus to the start date.
     ''' </summary>
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComissoes_Paint
             Call LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
 

@@ -485,6 +485,7 @@ Partial Public Class FRM_Relatorio_Transferencia_Entre_Estoque
 #Region "FRM_Event_RelanzaGrid"
     Private Sub FRM_RelatorioProdutosCMV_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCMV_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
 

@@ -414,10 +414,11 @@ Partial Public Class FRM_Relatorio_Transferencia_Estoque_Lojas
         End Try
     End Function
     ''' <summary>
-    ''' This runs on every repaint, so focus keeps returning to the start date.
+    ''' The first paint of the form moves focus to the start date.
     ''' </summary>
     Private Sub FRM_RelatorioProdutosCMV_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCMV_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
 

@@ -23,6 +23,7 @@ Partial Public Class FRM_Relatorio_Venda_Sintetica
 
     Private Sub FRM_Relatorio_Venda_Sintetica_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_Relatorio_Venda_Sintetica_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

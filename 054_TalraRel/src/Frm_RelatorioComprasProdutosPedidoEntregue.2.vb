@@ -307,6 +307,7 @@ Partial Public Class FRM_RelatorioComprasProdutosPedidoEntregue
     End Function
     Private Sub FRM_RelatorioComprasProdutosPedidoEntregue_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComprasProdutosPedidoEntregue_Paint
             FuncoesDados.LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try

@@ -233,6 +233,7 @@ Partial Public Class FRM_RelatorioComprasProdutosMensal
     End Sub
     Private Sub FRM_RelatorioComprasProdutosMensal_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComprasProdutosMensal_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
 
