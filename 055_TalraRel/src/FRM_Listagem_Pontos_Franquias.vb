@@ -389,10 +389,11 @@ Public Class FRM_Listagem_Pontos_Franquias
 #End Region
 
     ''' <summary>
-    ''' Focus returns to the start date every time the form repaints.
+    ''' The first paint of the form moves focus to the start date.
     ''' </summary>
     Private Sub FRM_Listagem_Pontos_Franquias_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_Listagem_Pontos_Franquias_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

@@ -309,6 +309,7 @@ Partial Public Class FRM_RelatorioBalancete
     End Function
     Private Sub FRM_RelatorioBalancete_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioBalancete_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

@@ -300,8 +300,9 @@ Partial Public Class FRM_RelatorioComprasProdutosMensal
     End Sub
 
     Private Sub FRM_RelatorioComprasProdutosMensal_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        ' Runs on every repaint, so focus returns to the year field each time the form is redrawn.
+        ' The first paint of the form moves focus to the year field.
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComprasProdutosMensal_Paint
             txtDataInicio.Focus()
 
 

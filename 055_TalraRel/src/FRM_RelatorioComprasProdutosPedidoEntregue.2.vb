@@ -388,10 +388,11 @@ Partial Public Class FRM_RelatorioComprasProdutosPedidoEntregue
 #Region "Adicionais"
 
     ''' <summary>
-    ''' Focus returns to the start date on every repaint.
+    ''' The first paint of the form moves focus to the start date.
     ''' </summary>
     Private Sub FRM_RelatorioComprasProdutosPedidoEntregue_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComprasProdutosPedidoEntregue_Paint
             FuncoesDados.LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
 

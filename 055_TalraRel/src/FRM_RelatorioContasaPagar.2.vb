@@ -482,6 +482,7 @@ Partial Public Class FRM_RelatorioContasaPagar
 
     Private Sub FRM_RelatorioContasaPagar_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioContasaPagar_Paint
             If txtDataInicio.Visible = True Then
                 Call LimpaeFoco(txtDataInicio, False)
             Else

@@ -436,6 +436,7 @@ Partial Public Class FRM_RelatorioProdutosVendidos
 
     Private Sub FRM_RelatorioProdutosVendidos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosVendidos_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

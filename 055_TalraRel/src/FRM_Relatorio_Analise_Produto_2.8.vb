@@ -154,6 +154,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
 #Region "Rotinas Diversas"
     Private Sub FRM_RelatorioProdutosCMV_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCMV_Paint
             LimpaeFoco(txtCodigo, False)
         Catch ex As Exception
 

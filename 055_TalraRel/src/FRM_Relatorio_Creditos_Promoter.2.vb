@@ -535,6 +535,7 @@ Partial Public Class FRM_Relatorio_Creditos_Promoter
 
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComissoes_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
 

@@ -432,6 +432,7 @@ Partial Public Class FRM_Relatorio_Diferencas_Caixa
 
     Private Sub FRM_RelatorioProdutosCMV_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCMV_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
 

@@ -424,6 +424,7 @@ Partial Public Class FRM_Relatorio_Transferencia_Entre_Estoque
     End Function
     Private Sub FRM_RelatorioProdutosCMV_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosCMV_Paint
             Call LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
             Exit Sub
