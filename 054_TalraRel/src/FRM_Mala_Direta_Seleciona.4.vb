@@ -199,7 +199,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
             Dim headerArea As PageHeaderArea
             phf = New PageHeaderFooter(headerArea, footerArea)
             Figura = PictureBox1.Image
-            component.PageHeaderFooter = Nothing
+            component.PageHeaderFooter = phf
             component.Margins.Bottom = 70
             component.Margins.Top = 110
 

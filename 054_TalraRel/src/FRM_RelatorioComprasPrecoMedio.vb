@@ -268,7 +268,7 @@ Public Class FRM_RelatorioComprasPrecoMedio
 
             FuncoesDados.Figura = PictureBox1.Image
 
-            link.PageHeaderFooter = Nothing
+            link.PageHeaderFooter = Nada
 
             link.Margins.Bottom = 5
             link.Margins.Top = 5

@@ -338,7 +338,7 @@ Public Class FRM_RelatorioDescidaProdutos
 
             Figura = PictureBox1.Image
 
-            Link.PageHeaderFooter = Nothing
+            Link.PageHeaderFooter = P_H_F
 
             Link.Margins.Bottom = 5
             Link.Margins.Top = 5

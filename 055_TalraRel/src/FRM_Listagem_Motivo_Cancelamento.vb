@@ -215,7 +215,7 @@ Public Class FRM_Listagem_Motivo_Cancelamento
             ' Assigned before CreateDocument for the same reason as the title.
             Figura = PictureBox1.Image
 
-            p1.PageHeaderFooter = Nothing
+            p1.PageHeaderFooter = phfHeaderFooter
 
             p1.Margins.Bottom = 70
             p1.Margins.Top = 110

@@ -184,7 +184,7 @@ Public Class FRM_RelatorioComposicoesPAF
             ' PictureBox1 is never shown on screen; its image is only taken for printing.
             Figura = CType(PictureBox1.Image, System.Drawing.Bitmap)
 
-            printableLink.PageHeaderFooter = Nothing
+            printableLink.PageHeaderFooter = pageFooter
 
             printableLink.Margins.Bottom = 70
             ' The top margin is larger than the bottom one to make room for the page header area.
