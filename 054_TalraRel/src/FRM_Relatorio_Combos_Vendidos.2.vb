@@ -219,9 +219,9 @@ Partial Public Class FRM_Relatorio_Combos_Vendidos
             Dim Reporte As New PrintableComponentLink(New PrintingSystem)
             Reporte.Component = GridControl1
             If Licenca_Multilojas = False Then
-                TituloRelatorio = "Produtos por Operador"
+                TituloRelatorio = "Vendas de Combos"
             Else
-                TituloRelatorio = "Produtos por Operador" + Replace(ArmazenaLojaExporta, "LJ", " Loja:")
+                TituloRelatorio = "Vendas de Combos" + Replace(ArmazenaLojaExporta, "LJ", " Loja:")
             End If
             AddHandler Reporte.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim pageFooterArea1 As New PageFooterArea()
