@@ -227,7 +227,7 @@ Partial Public Class FRM_Composicoes
                 If Not UsarCLS.ProcuraCampoBD("Produto Composto", "Nome Produto", UsarCLS.ConexaoDados, "SELECT * FROM [Estoque] WHERE [Código Produto] = " & crtNumero(ArmazenaCodigoCardapio) & " AND [Loja] = " & crtNumero(UsarCLS.ConfigLoja), UsarCLS.TemWEB) Then MsgBox("Produto não encontrado !", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, UsarCLS.paf_nome) : Exit Function
                 ' Retorno1 and Retorno2 hold the values of the two fields passed to
                 ' ProcuraCampoBD, in that order: the composite flag and the product name.
-                If Not CBool2(UsarCLS.Retorno1) Then MsgBox("O produto: " & UsarCLS.Retorno2 & " não é composto !", MsgBoxStyle.AbortRetryIgnore, UsarCLS.paf_nome) : Exit Function
+                If Not CBool2(UsarCLS.Retorno1) Then MsgBox("O produto: " & UsarCLS.Retorno2 & " não é composto !", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, UsarCLS.paf_nome) : Exit Function
                 If MsgBox("Copiar a composição para a ficha do produto (" & UsarCLS.Retorno2 & ") ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, UsarCLS.paf_nome) = MsgBoxResult.No Then Return False
                 If UsarCLS.ProcuraCampos1("Código Composto", UsarCLS.ConexaoDados, "SELECT * FROM [Composições] WHERE [Código Composto] = " & crtNumero(ArmazenaCodigoCardapio) & " AND [Loja] = " & crtNumero(UsarCLS.ConfigLoja), UsarCLS.TemWEB) Then
                     ' DefaultButton2 makes No the default, so pressing Enter does not overwrite an

@@ -174,7 +174,7 @@ Public Class FRM_RelatorioProdutoAcompanhamento
         Try
             ' An empty grid is reported and nothing is printed.
             If GridView2.DataRowCount = 0 Then
-                MsgBox("Lista sem dados !", 2, UsarCLS.paf_nome)
+                MsgBox("Lista sem dados !", MsgBoxStyle.Information, UsarCLS.paf_nome)
                 Exit Function
             End If
             Cursor.Current = Cursors.WaitCursor
