@@ -373,6 +373,7 @@ Partial Public Class FRM_Relatorio_Produtos_Atendente
 
     Private Sub FRM_RelatorioFaturamento_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioFaturamento_Paint
             FuncoesDados.LimpaeFoco(Me.txtDataInicio, False)
         Catch ex As Exception
         End Try

@@ -203,6 +203,7 @@ Partial Public Class FRM_RelatorioProdutosSetor
 
     Private Sub FRM_RelatorioProdutosSetor_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosSetor_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
 

@@ -415,6 +415,7 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
 
     Private Sub FRM_RelatorioProdutosVendidosTerminais_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosVendidosTerminais_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

@@ -204,10 +204,11 @@ Partial Public Class FRM_RelatorioResumoMovimento
     End Function
 
     ''' <summary>
-    ''' Runs on every repaint, so each repaint moves focus back to the start date.
+    ''' The first paint of the form moves focus to the start date.
     ''' </summary>
     Private Sub FRM_RelatorioResumoMovimento_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioResumoMovimento_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

@@ -419,10 +419,11 @@ Partial Public Class FRM_RelatorioTemposEntrega
     End Sub
 
     ''' <summary>
-    ''' Runs on every repaint, so focus returns to the start date whenever the form is redrawn.
+    ''' The first paint of the form moves focus to the start date.
     ''' </summary>
     Private Sub FRM_RelatorioTemposEntrega_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioTemposEntrega_Paint
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

@@ -276,8 +276,8 @@ Partial Public Class FRM_Relatorio_Analise_Produto
 
     Private Sub FRM_RelatorioBalancete_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            ' Runs on every repaint, so focus goes back to the start date each time the form is
-            ' painted.
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioBalancete_Paint
+            ' The first paint of the form moves focus to the start date.
             txtDataInicio.Focus()
         Catch ex As Exception
         End Try

@@ -432,6 +432,7 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
 
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComissoes_Paint
             FuncoesDados.LimpaeFoco(txtDataInicio, False)
 
         Catch ex As Exception

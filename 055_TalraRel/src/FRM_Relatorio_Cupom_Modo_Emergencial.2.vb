@@ -312,6 +312,7 @@ Partial Public Class FRM_Relatorio_Cupom_Modo_Emergencial
 #End Region
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComissoes_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try

@@ -136,6 +136,7 @@ Partial Public Class FRM_Relatorio_DRE
 
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioComissoes_Paint
             LimpaeFoco(cbAno, False)
         Catch ex As Exception
 

@@ -379,7 +379,8 @@ Partial Public Class FRM_Relatorio_Faturamento_Periodo
 
     Private Sub FRM_RelatorioFaturamento_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            ' Runs on every repaint, so focus keeps returning to the start date.
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioFaturamento_Paint
+            ' The first paint of the form moves focus to the start date.
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
 

@@ -348,10 +348,11 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
     End Function
 
     ''' <summary>
-    ''' Runs on every repaint, returning focus to the start date each time.
+    ''' The first paint of the form moves focus to the start date.
     ''' </summary>
     Private Sub FRM_RelatorioProdutosVendidos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosVendidos_Paint
             LimpaeFoco(Me.txtDataInicio, False)
         Catch ex As Exception
         End Try

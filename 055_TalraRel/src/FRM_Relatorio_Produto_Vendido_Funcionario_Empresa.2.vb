@@ -419,6 +419,7 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
 
     Private Sub FRM_RelatorioProdutosVendidos_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
+            RemoveHandler Me.Paint, AddressOf FRM_RelatorioProdutosVendidos_Paint
             LimpaeFoco(txtDataInicio, False)
         Catch ex As Exception
         End Try
