@@ -497,9 +497,9 @@ Partial Public Class FRM_Vendas_Balcao
         ItemCodigoLast = ""
         Try
             For cont = lstProduto.Items.Count - 1 To 0 Step -1
-                ' And binds tighter than Or. A product row matches even with image 3. A complement
-                ' row matches only when SemADD is False and the image is not 3.
-                If YesUmProduto(cont) Or YesUmComplemento(cont) And Not SemADD _
+                ' SemADD filters only complement rows; the image-3 test applies to product and
+                ' complement rows alike.
+                If (YesUmProduto(cont) Or (YesUmComplemento(cont) And Not SemADD)) _
                 And Not GetLstImage(lstProduto, cont) = 3 Then
                     ItemCodigoLast = GetLstTexto(lstProduto, cont, 0)
                     ' With EmQTDE, the quantity in column 2 of the matched row is also stored in
