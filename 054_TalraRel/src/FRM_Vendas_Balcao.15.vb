@@ -168,11 +168,10 @@ Partial Public Class FRM_Vendas_Balcao
     End Function
     ''' <summary>
     ''' Moves the selection up one row. From the top row, or with nothing selected, it selects the
-    ''' last row and searches again.
+    ''' last row.
     ''' </summary>
     Private Sub ListaSobeItem()
         Try
-Back:
             Dim lst As New ListViewItem
             Dim ilst As Integer = -1
             For Each lst In lstProduto.Items
@@ -187,7 +186,6 @@ Back:
                 Util.Formulario.evento()
             Else
                 ListaIndexSet(lstProduto.Items.Count - 1)
-                GoTo Back
             End If
 
         Catch ex As Exception

@@ -280,8 +280,8 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
     End Function
     Private Sub ListaSobeItem()
         Try
-            ' With no row selected, the last row is selected and the loop runs again, so the next
-            ' pass moves up from the last row. An empty list exits because -1 equals Count - 1.
+            ' From the top row, or with no row selected, the last row is selected. An empty list
+            ' exits because -1 equals Count - 1.
             Do
                 Dim MinhaLista As New ListViewItem
                 Dim iIndice = -1
@@ -301,6 +301,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                     Exit Sub
                 Else
                     ListaIndexSet(lstProduto.Items.Count - 1)
+                    Exit Sub
                 End If
             Loop
         Catch ex As Exception
