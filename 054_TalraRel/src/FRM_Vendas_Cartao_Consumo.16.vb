@@ -96,16 +96,13 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                                       = False Then
 
                     ' On a failed print, the response file is deleted and a non-confirmation is
-                    ' sent before the shared close step below.
+                    ' sent before the shared close step below; only a printed receipt is confirmed.
                     If File.Exists(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\" & _
                                           "intpos." & UsarTEF.Terminal_TEF) Then _
                                           Kill(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\" & _
                               "intpos." & UsarTEF.Terminal_TEF)
 
                     UsarTEF.Nao_Confirma_TEF(TipoTef)
-
-                    'cancela ADM depois de imprimir
-                    UsarTEF.Confirma_TEF(True, TipoTef)
                 Else
                     'cancela ADM depois de imprimir
                     UsarTEF.Confirma_TEF(True, TipoTef)

@@ -456,14 +456,15 @@ RefazDDI:
                 UsarTEF.CaminhoTEF(TipoTEF)
 
                 ' When the receipt fails to print, the response file intpos.<terminal> is deleted
-                ' and a non-confirmation is sent before the Confirma_TEF call below.
+                ' and a non-confirmation is sent; only a printed receipt is confirmed.
                 If Not UsarECF.ImprimeTEFADMECF(Config.Config_Perifericos_Modelo_ECF, UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF, UsarTEF.Config_Vias_TEF, Config.CaixaNumero, ComCLS.comTempECF, Config.ConexaoDadosLocal, Config.Config_Perifericos_Serie_ECF, Config.Config_Data_Movimento_ECF, ConfigLoja, Config.Config_Perifericos_Numero_ECF, True) Then
                     If File.Exists(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF) Then
                         Kill(UsarTEF.Config_Caminho_TEF & UsarTEF.Config_TEF_RESP & "\intpos." & UsarTEF.Terminal_TEF)
                     End If
                     UsarTEF.Nao_Confirma_TEF(TipoTEF)
+                Else
+                    UsarTEF.Confirma_TEF(True, TipoTEF)
                 End If
-                UsarTEF.Confirma_TEF(True, TipoTEF)
             Else
 
                 UsarTEF.Limpa_Arquivos_TEF(TipoTEF)
@@ -538,13 +539,13 @@ RefazDDI:
                     End If
 
                     UsarTEF.Nao_Confirma_TEF(TipoTEF)
+                Else
+                    ' The cancellation path waits half a second between printing and confirming; the
+                    ' ADM path has no such pause.
+                    Thread.Sleep(500)
+
+                    UsarTEF.Confirma_TEF(True, TipoTEF)
                 End If
-
-                ' The cancellation path waits half a second between printing and confirming; the
-                ' ADM path has no such pause.
-                Thread.Sleep(500)
-
-                UsarTEF.Confirma_TEF(True, TipoTEF)
             Else
 
                 UsarTEF.Limpa_Arquivos_TEF(TipoTEF)

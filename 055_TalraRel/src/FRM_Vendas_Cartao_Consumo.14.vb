@@ -784,10 +784,11 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
                     UsarTEF.Nao_Confirma_TEF(TipoTef, "", "")
 
+                Else
+
+                    UsarTEF.Confirma_TEF(True, TipoTef, "", "")
 
                 End If
-
-                UsarTEF.Confirma_TEF(True, TipoTef, "", "")
 
             Else
 
