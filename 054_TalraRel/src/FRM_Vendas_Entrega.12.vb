@@ -188,11 +188,12 @@ Partial Public Class FRM_Vendas_Entrega
                     ArmazenaCodigo = txtInputDado.Text
                     If ArmazenaQuantidade = "" Then
                         ArmazenaQuantidade = "1"
-                    Else
+                    End If
                         Dim soma1 As Double = 0
                         Aviso = ""
                         soma = ""
-                        If ArmazenaQtdeMaxima > 0 Then
+                        ' A maximum of 0 or less, or an empty one, means no limit.
+                        If CDbl2(ArmazenaQtdeMaxima) > 0 Then
                             soma = "SELECT "
                             soma = soma & vbTab & "SUM([Quantidade]) AS soma "
                             soma = soma & "FROM "
@@ -220,7 +221,6 @@ Partial Public Class FRM_Vendas_Entrega
                                 End If
                             End If
                         End If
-                    End If
                     If Not VendeItemProduto(True, False, True, False, 0, Decimal.Zero, "", Nothing) Then
                         AnalisaTeclaAtalho = False
                         Exit Function

@@ -304,7 +304,7 @@ Partial Public Class FRM_Vendas_Entrega
                     If Config.Config_Vendas_Codigo_Barras Then
                         If ArmazenaQuantidade = "" Then
                             ArmazenaQuantidade = "1"
-                            GoTo VendeProduto
+                            GoTo ProdutoEscolhido
                         Else
                             GoTo ProdutoEscolhido
                         End If
@@ -358,8 +358,8 @@ ProdutoEscolhido:
                     dblSoma = 0
 
 
-                    ' A maximum of zero or less means the product has no limit.
-                    If CDbl(ArmazenaQtdeMaxima) > 0 Then
+                    ' A maximum of zero or less, or an empty one, means the product has no limit.
+                    If CDbl2(ArmazenaQtdeMaxima) > 0 Then
 
                         'Pesquisando o total digitado nessa mesa para ver se não ultrapassou a quantidade máxima
 
@@ -407,8 +407,6 @@ ProdutoEscolhido:
 
                     End If
 
-' Barcode mode with no preset quantity jumps straight here, which sells one unit without the
-' maximum-quantity check.
 VendeProduto:
 
                     ' On failure the mode stays unchanged, so the same item can be retried.
