@@ -26,8 +26,9 @@ Partial Public Class FRM_Pagamento
 #Region "EVITA ERRO DE DIGITAÇÃO"
     Private Sub TelaEvitaErroTouch()
         Try
-            Dim evitaerroTouch As New Frm_Balcao_Touch_Evita_Erro()
-            evitaerroTouch.ShowDialog()
+            Using evitaerroTouch As New Frm_Balcao_Touch_Evita_Erro()
+                evitaerroTouch.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub

@@ -486,8 +486,9 @@ Partial Public Class Frm_Balcao_Touch
     End Function
     Private Sub TelaEvitaErro()
         Try
-            Dim balcao_evita As New Frm_Balcao_Touch_Evita_Erro
-            balcao_evita.ShowDialog()
+            Using balcao_evita As New Frm_Balcao_Touch_Evita_Erro
+                balcao_evita.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub

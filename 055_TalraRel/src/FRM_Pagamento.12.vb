@@ -87,8 +87,9 @@ Partial Public Class FRM_Pagamento
     Private Sub TelaEvitaErroTouch()
         Try
 
-            Dim tela As New Frm_Balcao_Touch_Evita_Erro
-            tela.ShowDialog()
+            Using tela As New Frm_Balcao_Touch_Evita_Erro
+                tela.ShowDialog()
+            End Using
 
         Catch ex As Exception
         End Try

@@ -9,8 +9,9 @@ Partial Public Class Frm_Balcao_Touch
     Private Sub TelaEvitaErro()
         Try
             'Usado para evitar a mensagem de erro quando uma nova instância for liberada
-            Dim MyForm As New Frm_Balcao_Touch_Evita_Erro
-            MyForm.ShowDialog()
+            Using MyForm As New Frm_Balcao_Touch_Evita_Erro
+                MyForm.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
