@@ -183,6 +183,48 @@ Public Class EntregaTests
         End Try
     End Sub
 
+    ' The same maximum on a shortcut key that sells without a quantity: a pizza sold at most
+    ' once per order, one entered, then its key; the key's default unit is refused with the
+    ' warning and the order keeps one
+    <Fact>
+    Public Sub AtalhoSemQuantidadeRecusaAlemDaMaxima()
+        Ambiente.Consulta("UPDATE [Estoque] SET [Quantidade Venda] = 1, [Tecla Terminal] = 'Q' WHERE [Código Produto] = 999011")
+        ComCLS.FrmVenda = "Entrega"
+        Tela.Sessao()
+        Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE ENTREGA', '1', 29)")
+        Dim lancado As Decimal = 0
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_Vendas_Entrega)(Sub() FuncoesDados.FrmVendaEntrega(Nothing, False),
+                Sub(t)
+                    Try
+                        Dim ate = Date.Now.AddSeconds(20)
+                        While CType(Tela.Membro(t, "lblOperacoes"), Control).Text <> "Telefone" AndAlso Date.Now < ate
+                            Application.DoEvents()
+                            Threading.Thread.Sleep(50)
+                        End While
+                        Digita(t, "1133339901")    ' the customer
+                        Digita(t, "999011")        ' code
+                        Digita(t, Nothing)         ' quantity 1
+                        Config.Config_Vendas_Atalho_Sem_Quantidade = True
+                        Try
+                            t.GetType().GetMethod("AnalisaTeclaAtalho", Tela.Flags).Invoke(t, {"Q"})
+                            Application.DoEvents()
+                        Finally
+                            Config.Config_Vendas_Atalho_Sem_Quantidade = False
+                        End Try
+                        Dim soma = Ambiente.Consulta("SELECT SUM([Quantidade]) FROM [Movimentação] WHERE [Mesa] = " & (-CInt(Config.TerminalNumero)) & " AND [Código Produto] = 999011").Rows(0)(0)
+                        If Not IsDBNull(soma) Then lancado = CDec(soma)
+                    Finally
+                        t.GetType().GetField("AllowClose", Tela.Flags).SetValue(t, True)
+                    End Try
+                End Sub)
+            Assert.True(lancado = 1D, lancado & ": " & String.Join(" / ", mensagens))
+            Assert.True(mensagens.Any(Function(m) m.Contains("supera a quantidade máxima")), String.Join(" / ", mensagens))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Código Produto] = 999011")
+        End Try
+    End Sub
+
     Private Shared Function Membro(ByVal o As Object, ByVal nome As String) As Object
         Return o.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
     End Function
