@@ -171,16 +171,15 @@ PulaPromotor:
                         End If
                     End If
 
-                    ' In barcode mode, a quantity preset with "*" goes through the negative and
-                    ' maximum checks. Without one, the quantity is 1 and the flow jumps straight
-                    ' to VendeItem, so those checks are skipped.
+                    ' In barcode mode, a quantity preset with "*" and the default quantity of 1
+                    ' both go through the negative and maximum checks.
                     If Config.Config_Vendas_Codigo_Barras Then
 
                         If ArmazenaQuantidade <> "" Then
                             GoTo ExecutaInsert
                         Else
                             ArmazenaQuantidade = "1"
-                            GoTo VendeItem
+                            GoTo ExecutaInsert
                         End If
 
                     Else
@@ -280,8 +279,8 @@ ExecutaInsert:
                         strConexao = Config.ConexaoDados
                     End If
 
-                    ' A maximum of zero or less disables the maximum-quantity check.
-                    If CDbl(ArmazenaQtdeMaxima) > 0 Then
+                    ' A maximum of zero or less, or an empty one, disables the maximum-quantity check.
+                    If CDbl2(ArmazenaQtdeMaxima) > 0 Then
 
                         sql = "SELECT "
                         sql &= vbTab & "SUM([Quantidade]) AS soma "
@@ -322,7 +321,6 @@ ExecutaInsert:
                         End If
                     End If
 
-' Barcode mode with no preset quantity jumps here directly with quantity 1.
 VendeItem:
                     'insere o item na mesa
                     If Not VendeItemProduto(True, True) Then
