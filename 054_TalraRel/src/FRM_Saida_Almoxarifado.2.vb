@@ -260,6 +260,7 @@ Partial Public Class FRM_Saida_Almoxarifado
     Private Function ImprimeAlmoxarifado(ByVal arzImpresso As Boolean) As Boolean
 
         ImprimeAlmoxarifado = False
+        Dim ps As DevExpress.XtraPrinting.PrintingSystem = Nothing
 
         Try
 
@@ -269,7 +270,6 @@ Partial Public Class FRM_Saida_Almoxarifado
             End If
 
             Dim pcl As DevExpress.XtraPrinting.PrintableComponentLink
-            Dim ps As DevExpress.XtraPrinting.PrintingSystem
             Dim phf As DevExpress.XtraPrinting.PageHeaderFooter
             Dim pfa As DevExpress.XtraPrinting.PageFooterArea
 
@@ -325,6 +325,7 @@ Partial Public Class FRM_Saida_Almoxarifado
 
         Finally
             Cursor.Current = Cursors.Default
+            If ps IsNot Nothing Then ps.Dispose()
         End Try
 
     End Function
