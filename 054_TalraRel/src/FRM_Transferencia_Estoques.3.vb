@@ -35,7 +35,9 @@ Partial Public Class FRM_Transferencia_Estoques
             Me.Cursor = Cursors.WaitCursor
 
             If txtCodigoInventario.Text = "" Then
-                GeraCodigoTransferencia()
+                If Not GeraCodigoTransferencia() Then
+                    Return False
+                End If
             Else
                 Dim strSQLDeleteTransferencia As String = "CotacaodePrecos_Delete " & Formata_Numerico_Dados(txtCodigoInventario.Text)
                 If Not InserirRegistro(strSQLDeleteTransferencia) Then
@@ -245,7 +247,7 @@ Partial Public Class FRM_Transferencia_Estoques
                     End With
                     strSQLAtualizaEstoque = "UPDATE [Estoque Auxiliar] SET [Quantidade Estoque] = " & Util.Conversoes.Converters.Formata_Numerico_Dados(strSQLAuxiliar) & " + " & Formata_Numerico_Dados(GridView2.GetRowCellDisplayText(i, "Quantidade Transferência")) & " WHERE [Código Estoque] = " & cboEstoqueDestino.EditValue & " AND [Código Produto] = " & Formata_Numerico_Dados(GridView2.GetRowCellDisplayText(i, "Código Produto")) & " AND Loja = " & ConfigLoja
                     bAtualizaEstoqueAuxiliar = True
-                    sCodigoProduto = Util.Conversoes.Converters.Formata_Numerico_Dados(strSQLAuxiliar)
+                    sCodigoProduto = Formata_Numerico_Dados(GridView2.GetRowCellDisplayText(i, "Quantidade Transferência"))
                     sQuantidadeAtual = ComCLS.GetQuantidadeAtualEstoque(ConexaoFuncoesDados, Formata_Numerico_Dados(GridView2.GetRowCellDisplayText(i, "Código Produto")), ComCLS.ConfigLojaPadrao, bAtualizaEstoqueAuxiliar, cboEstoqueDestino.EditValue)
                 End If
 
