@@ -436,13 +436,15 @@ Partial Public Class FRM_Transferencia_Estoques_Lojas
                 If Not LancarContasPagar() Then
                     FuncoesDados.MontaMsgBox("Erro ao lançar no contas a pagar, por favor, verifique uma possível inconsistência nos dados!", 3, Config.paf_nome)
                     ' Return Nothing yields False for a Boolean, but by now every stock row has
-                    ' already been saved.
+                    ' already been saved, so the grid is printed and cleared.
+                    ImprimeProdutos(False, "Transferência Estoque Lojas: " & txtNomeOrigem.Text & " para " & txtNomeDestino.Text)
+                    LimpaCampos()
                     Return Nothing
                 End If
             End If
 
-            ' Printing and clearing happen only after every row and the payables succeed, so a
-            ' failed save leaves the grid for retry.
+            ' Printing and clearing happen only after every row is written, so a failed row
+            ' leaves the grid for retry.
             ImprimeProdutos(False, "Transferência Estoque Lojas: " & txtNomeOrigem.Text & " para " & txtNomeDestino.Text)
 
             LimpaCampos()
