@@ -228,6 +228,7 @@ Partial Public Class FRM_Saida_Almoxarifado
 
     Private Function ImprimeAlmoxarifado(ByVal arzImpresso As Boolean) As Boolean
         ImprimeAlmoxarifado = False
+        Dim Link As PrintableComponentLink = Nothing
 
         Try
 
@@ -238,8 +239,6 @@ Partial Public Class FRM_Saida_Almoxarifado
             End If
 
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-
-            Dim Link As PrintableComponentLink
 
             Link = New PrintableComponentLink(New PrintingSystem())
             Link.Component = GridControl1
@@ -288,6 +287,7 @@ Partial Public Class FRM_Saida_Almoxarifado
             MsgBox(Ex.Message, 0)
         Finally
             System.Windows.Forms.Cursor.Current = Cursors.Default
+            If Link IsNot Nothing Then Link.PrintingSystem.Dispose()
         End Try
     End Function
 
