@@ -120,9 +120,9 @@ Partial Public Class FRM_Saida_Almoxarifado
                 Exit Function
             End If
 
-            ' A quantity of exactly zero is refused. Text that CDbl2 reads as 0 lands here as
+            ' A quantity of zero or less is refused. Text that CDbl2 reads as 0 lands here as
             ' well.
-            If CDbl2(txtQtdeTransferencia.Text) = 0 Then
+            If CDbl2(txtQtdeTransferencia.Text) <= 0 Then
                 MsgBox("Quantidade para saída inválida !", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
                 LimpaeFoco(txtQtdeTransferencia, True)
                 Exit Function
