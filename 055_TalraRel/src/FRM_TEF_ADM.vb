@@ -59,7 +59,7 @@ Public Class FRM_TEF_ADM
 
             Me.lstFuncao.Items.Clear()
 
-            Dim ddConn As New SqlConnection(UsarCLS.ConexaoDados)
+            Using ddConn As New SqlConnection(UsarCLS.ConexaoDados)
             ' The list order follows [Código Função], so the first row selected on load is the
             ' lowest code.
             Dim ddComm As New SqlCommand("SELECT * FROM [Tef Funções ADM] ORDER BY [Código Função]", ddConn)
@@ -80,6 +80,8 @@ Public Class FRM_TEF_ADM
                 End If
 
             End While
+            ddDR.Close()
+            End Using
 
             Try
 
@@ -338,10 +340,6 @@ Public Class FRM_TEF_ADM
                         Else
 
                             UsarTEF.Nao_Confirma_TEF("Dedicado", "CRÉDITO", NSU)
-
-                            ConfirmaCartaoCredito(NSU)
-
-                            FinalizaTransacao() ' retira PAGINACAO
 
                         End If
 
