@@ -85,6 +85,7 @@ Public Class FRM_Teclado_Input_Padrao
                     End If
                     'Devolve valor para o modulo 
                     VariavelInputPadrao = Valor
+                    ControleTeclado1.CleanRetorno()
                     CloseFRM()
             End Select
         Catch ex As Exception
@@ -109,6 +110,18 @@ Public Class FRM_Teclado_Input_Padrao
     Private Sub CloseFRM()
         Try
             Me.Close()
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The one instance is reused and Load does not run again, so each showing clears the
+    ''' previous value and starts polling, and hiding stops it.
+    ''' </summary>
+    Private Sub FRM_Teclado_Input_Padrao_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+        Try
+            If Me.Visible Then VariavelInputPadrao = Nothing
+            Timer1.Enabled = Me.Visible
         Catch ex As Exception
         End Try
     End Sub
