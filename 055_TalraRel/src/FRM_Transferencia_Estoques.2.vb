@@ -114,7 +114,9 @@ Partial Public Class FRM_Transferencia_Estoques
             ' procedure runs for the existing code before the lines are written again.
             If txtCodigoInventario.Text = "" Then
                 '' --> Gera o número do movimento
-                GeraCodigoTransferencia()
+                If Not GeraCodigoTransferencia() Then
+                    Return False
+                End If
             Else
                 ' If this fails, the method returns False without writing any lines.
                 If Not InserirRegistro("CotacaodePrecos_Delete " & Formata_Numerico_Dados(txtCodigoInventario.Text)) Then
