@@ -72,7 +72,7 @@ Partial Public Class FRM_Transferencia_Estoques
                     txtQtdeOrigem.Text = UsarCLS.Retorno1
                 End If
                 'Se a quantidade do produto no estoque origem for 0, não pode ser transferido
-                If UsarCLS.CDblMister(txtQtdeOrigem.Text) = 0 Then
+                If UsarCLS.CDblMister(txtQtdeOrigem.Text) <= 0 Then
                     MontaMsgBox("Sem estoque na origem para transferência !", 2, UsarCLS.paf_nome)
                     LimpaeFoco(txtCodigoProduto, True)
                     Exit Sub
