@@ -297,10 +297,13 @@ Partial Public Class FRM_Transferencia_Estoques_Lojas
                 If Not InserirRegistro(SqlDua) Then GravaTransferencia = False : Exit Function
             Next
             ' Payables are posted only after every row is written. If posting fails, this method
-            ' returns False without undoing the stock updates above.
+            ' returns False without undoing the stock updates above, and the saved grid is printed
+            ' and cleared so it cannot be saved again.
             If gbContasPagar.Visible Then
                 If Not LancarContasPagar() Then
                     MontaMsgBox("Erro ao lançar no contas a pagar, por favor, verifique uma possível inconsistência nos dados!", 3, paf_nome)
+                    ImprimeProdutos(False, "Transferência Estoque Lojas: " & txtNomeOrigem.Text & " para " & txtNomeDestino.Text)
+                    LimpaCampos()
                     Exit Function
                 End If
             End If
