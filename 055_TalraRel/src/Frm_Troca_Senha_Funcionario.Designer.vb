@@ -98,7 +98,7 @@ Partial Class FRM_Troca_Senha_Funcionario
         Me.txtNovaSenha.PasswordChar = Global.Microsoft.VisualBasic.ChrW(9824)
         Me.txtNovaSenha.Size = New System.Drawing.Size(136, 35)
         Me.txtNovaSenha.TabIndex = 1
-        Me.txtNovaSenha.Text = "121343"
+        Me.txtNovaSenha.Text = ""
         '
         'lblOperador
         '
