@@ -150,21 +150,22 @@ Public Class FRM_Troca_Senha_Funcionario
 
             If ComSEG.CriptografaSelleRio(Trim(UsarCLS.Retorno1), False) <> txtSenhaAtual.Text Then
                 MsgBox("Senha atual incorreta !", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
-                LimpaeFoco(txtNovaSenha, True)
+                LimpaeFoco(txtSenhaAtual, True)
 
                 Exit Function
             End If
 
-            Dim frm As New FRM_Troca_Senha_Funcionario_Confirmacao
-            frm.CodigoFuncionario = Me.CodigoFuncionario
-            frm.NovaSenha = txtNovaSenha.Text
-            frm.SenhaAlteradaOK = False
+            Using frm As New FRM_Troca_Senha_Funcionario_Confirmacao
+                frm.CodigoFuncionario = Me.CodigoFuncionario
+                frm.NovaSenha = txtNovaSenha.Text
+                frm.SenhaAlteradaOK = False
 
-            frm.ShowDialog()
+                frm.ShowDialog()
 
-            If Not frm.SenhaAlteradaOK Then
-                Exit Function
-            End If
+                If Not frm.SenhaAlteradaOK Then
+                    Exit Function
+                End If
+            End Using
 
             Me.Close()
             SenhaAlteradaOk = True
