@@ -309,8 +309,8 @@ Partial Public Class FRM_Transferencia_Estoques
     Private Function Filtrar() As Boolean
         Filtrar = False
         Try
-            ' A zero quantity is rejected before the availability and product checks.
-            If CDblMister(txtQtdeTransferencia.Text) = 0 Then
+            ' A zero or negative quantity is rejected before the availability and product checks.
+            If CDblMister(txtQtdeTransferencia.Text) <= 0 Then
                 MontaMsgBox("Digite a quantidade para transferência !", 2, Config.paf_nome)
                 LimpaeFoco(txtQtdeTransferencia, False)
                 Exit Function

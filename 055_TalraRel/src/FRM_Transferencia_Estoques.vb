@@ -332,9 +332,9 @@ Partial Public Class FRM_Transferencia_Estoques
         Filtrar = False
         UsarCLS.RotinaErro = "Filtrar"
         Try
-            ' Checks run in this order: a zero quantity, then a quantity above the source stock,
-            ' then a missing product. A quantity equal to the available stock is allowed.
-            If CDblMister(txtQtdeTransferencia.Text) = 0 Then
+            ' Checks run in this order: a zero or negative quantity, then a quantity above the
+            ' source stock, then a missing product. A quantity equal to the available stock is allowed.
+            If CDblMister(txtQtdeTransferencia.Text) <= 0 Then
                 MontaMsgBox("Digite a quantidade para transferência !", 2, UsarCLS.paf_nome)
                 LimpaeFoco(txtQtdeTransferencia, False)
                 Exit Function
