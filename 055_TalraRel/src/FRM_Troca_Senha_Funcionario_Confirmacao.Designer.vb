@@ -64,7 +64,7 @@ Partial Class FRM_Troca_Senha_Funcionario_Confirmacao
         Me.txtNovaSenha.PasswordChar = Global.Microsoft.VisualBasic.ChrW(9824)
         Me.txtNovaSenha.Size = New System.Drawing.Size(136, 35)
         Me.txtNovaSenha.TabIndex = 0
-        Me.txtNovaSenha.Text = "121343"
+        Me.txtNovaSenha.Text = ""
         '
         'Label1
         '
