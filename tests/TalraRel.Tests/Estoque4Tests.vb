@@ -126,6 +126,21 @@ Public Class Estoque4Tests
         Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [Transferencia Estoques] WHERE [Código Produto] = " & Produto1).Rows.Count)
     End Sub
 
+    ' a negative quantity is refused with its message and never reaches the list, so it cannot
+    ' turn the transfer round
+    <Fact>
+    Public Sub TransferenciaRecusaQuantidadeNegativa()
+        ' a row wrongly listed is cancelled, so the screen still closes
+        Tela.Respostas("Deseja cancelar a transferência atual") = 0
+        Dim mensagens = Transferencia(
+            Sub(t)
+                Digita(t, "txtQtdeTransferencia", "-4")
+                Assert.Equal(0, CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView).DataRowCount)
+            End Sub)
+        Assert.Equal("Quantidade para transferência inválida!", mensagens.First())
+        Assert.Equal(10D, Quantidade(Produto1, "1"))
+    End Sub
+
     ''' <summary>Opens the royalty invoice screen as the remittance screen's Gerar Fatura Royalty does, with the seeded store chosen for last month, and presses Incluir.</summary>
     Private Shared Function GeraFaturas(ByVal linhas As List(Of Integer)) As List(Of String)
         Dim inicio = New Date(Today.Year, Today.Month, 1).AddMonths(-1)
