@@ -247,6 +247,37 @@ Public Class EstoqueTests
         Assert.Equal(CDec(EstoqueCozinha), CDec(transferencia.Rows(0)("Código Estoque Destino")))
     End Sub
 
+    ' Produtos ▸ Transferência entre Estoques into a stock that already holds the product: its
+    ' stock history records the two units moved in, not the seven it held
+    <Fact>
+    Public Sub TransferenciaParaEstoqueComOProdutoRegistraQuantidadeMovida()
+        Ambiente.Consulta("INSERT INTO [Estoque Cadastro] ([Código Estoque], [Nome Estoque], [Loja]) VALUES (" & EstoqueCozinha & ", 'TESTE I31 COZINHA', 1)")
+        Ambiente.Consulta("INSERT INTO [Estoque Auxiliar] ([Quantidade Estoque], [Código Estoque], [Código Produto], [Loja]) VALUES (7, " & EstoqueCozinha & ", " & Produto1 & ", 1)")
+        Ambiente.Consulta("DELETE FROM [HistoricoMovimentacaoEstoque] WHERE [CodigoProduto] IN (" & Produto1 & ", " & Produto2 & ")")
+        Dim visualizacoes = FechaVisualizacoes(New List(Of String))
+        Try
+            Tela.Abre(Of FRM_Transferencia_Estoques)(
+                Sub()
+                    Dim frm As New FRM_Transferencia_Estoques
+                    frm.ShowDialog()
+                End Sub,
+                Sub(t)
+                    CType(Tela.Membro(t, "cboEstoqueDestino"), DevExpress.XtraEditors.LookUpEdit).EditValue = CDec(EstoqueCozinha)
+                    DigitaProduto(t, Produto1)
+                    Escreve(t, "txtQtdeTransferencia", "2")
+                    CType(Tela.Membro(t, "btnAdicionar"), Button).PerformClick()
+                    Tela.Clica(t, "btnMenuOperacoesGravar")
+                End Sub)
+            visualizacoes.Dispose()
+            Assert.Equal(9D, CDec(Ambiente.Consulta("SELECT [Quantidade Estoque] FROM [Estoque Auxiliar] WHERE [Código Produto] = " & Produto1 & " AND [Código Estoque] = " & EstoqueCozinha).Rows(0)(0)))
+            Dim entrada = Ambiente.Consulta("SELECT [QuantidadeMovimentacao] FROM [HistoricoMovimentacaoEstoque] WHERE [CodigoProduto] = " & Produto1 & " AND [TipoOperacao] = 'ENTRADA'")
+            Assert.Equal(1, entrada.Rows.Count)
+            Assert.Equal(2D, CDec(entrada.Rows(0)(0)))
+        Finally
+            Ambiente.Consulta("DELETE FROM [HistoricoMovimentacaoEstoque] WHERE [CodigoProduto] IN (" & Produto1 & ", " & Produto2 & ")")
+        End Try
+    End Sub
+
     ' A till's waste write-off (Desperdicio, as the till's Baixa de
     ' Desperdícios records it) waits for the back office; Produtos ▸ Almoxarifado lists it under
     ' DESPERDÍCIO, a further product is added, a quantity beyond its stock is refused, and saving
