@@ -587,6 +587,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             Else
                 link1.ShowPreviewDialog()
             End If
+            link1.PrintingSystem.Dispose()
+            link1.Dispose()
 
             Return True
 

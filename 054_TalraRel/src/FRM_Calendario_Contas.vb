@@ -814,6 +814,8 @@ Public Class FRM_Calendario_Contas
             Else
                 link.ShowPreviewDialog()
             End If
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
         Catch ex As Exception
 

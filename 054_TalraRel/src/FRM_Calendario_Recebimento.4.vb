@@ -570,6 +570,8 @@ Partial Public Class FRM_Calendario_Recebimento
             Else
                 printableComponentLink1.ShowPreviewDialog()
             End If
+            printableComponentLink1.PrintingSystem.Dispose()
+            printableComponentLink1.Dispose()
 
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)

@@ -287,6 +287,8 @@ Partial Public Class FRM_Cheques_Recebidos
             printableComponentLink1.Margins.Right = 5
             printableComponentLink1.CreateDocument()
             printableComponentLink1.ShowPreviewDialog()
+            printableComponentLink1.PrintingSystem.Dispose()
+            printableComponentLink1.Dispose()
 
             PrintRelatorio = True
 

@@ -348,6 +348,8 @@ Partial Public Class FRM_Consulta_NFe
             link.CreateDocument()
 
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
             fRet = True
         Catch ex As Exception

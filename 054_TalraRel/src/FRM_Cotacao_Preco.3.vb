@@ -322,6 +322,8 @@ Partial Public Class FRM_Cotacao_Preco
                 Else
                     objLink.ShowPreviewDialog()
                 End If
+                objLink.PrintingSystem.Dispose()
+                objLink.Dispose()
 
 
 

@@ -297,6 +297,8 @@ Public Class FRM_Listagem_Funcionario
 
             link1.CreateDocument()
             link1.ShowPreviewDialog()
+            link1.PrintingSystem.Dispose()
+            link1.Dispose()
 
             RetornoFuncao = True
         Catch ex As Exception

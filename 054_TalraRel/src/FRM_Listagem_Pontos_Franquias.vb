@@ -324,6 +324,8 @@ Public Class FRM_Listagem_Pontos_Franquias
             Else
                 printableLink.ShowPreviewDialog()
             End If
+            printableLink.PrintingSystem.Dispose()
+            printableLink.Dispose()
             PrintGridControl = True
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)

@@ -632,6 +632,8 @@ Partial Public Class FRM_RelatorioComissoes
             Link.Margins.Right = 5
             Link.CreateDocument()
             Link.ShowPreviewDialog()
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
 
             Return True
 

@@ -79,6 +79,8 @@ Partial Public Class FRM_RelatorioComissoes
                 ' The preview dialog is modal, so True is returned only after the user closes it.
                 .ShowPreviewDialog()
             End With
+            aplicacao.Dispose()
+            hhcomponentLink.Dispose()
             PrintComissao80Col = True
         Catch ex As Exception
             ' Errors are shown to the user and also logged, and the function returns False.

@@ -349,6 +349,8 @@ Partial Public Class FRM_RelatorioComposicoes
             ' The preview is modal. The cursor is reset only after it closes or after an error is
             ' shown.
             PCL.ShowPreviewDialog()
+            PCL.PrintingSystem.Dispose()
+            PCL.Dispose()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
         End Try
@@ -387,6 +389,8 @@ Partial Public Class FRM_RelatorioComposicoes
             ' The preview is modal. The cursor is reset only after it closes or after an error is
             ' shown.
             PCL.ShowPreviewDialog()
+            PCL.PrintingSystem.Dispose()
+            PCL.Dispose()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
         End Try

@@ -279,6 +279,8 @@ Partial Public Class FRM_RelatorioComprasFornecedoresMensal
             link.PrintingSystem.ShowMarginsWarning = False
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
         Catch ex As Exception
             MsgBox("Erro: " + ex.Message)

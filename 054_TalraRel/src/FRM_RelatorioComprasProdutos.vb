@@ -329,6 +329,8 @@ Public Class FRM_RelatorioComprasProdutos
 
             printableComponentLink1.CreateDocument()
             printableComponentLink1.ShowPreviewDialog()
+            printableComponentLink1.PrintingSystem.Dispose()
+            printableComponentLink1.Dispose()
 
         Catch ex As Exception
             MsgBox("Erro: " + ex.Message)

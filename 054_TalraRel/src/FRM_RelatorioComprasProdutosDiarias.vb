@@ -289,6 +289,8 @@ Public Class FRM_RelatorioComprasProdutosDiarias
             ' Invoke the Report's CreateDocument method to populate the document.
             printableComponentLink1.CreateDocument()
             printableComponentLink1.ShowPreviewDialog()
+            printableComponentLink1.PrintingSystem.Dispose()
+            printableComponentLink1.Dispose()
 
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)

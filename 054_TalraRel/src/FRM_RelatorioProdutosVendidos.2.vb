@@ -370,6 +370,8 @@ Partial Public Class FRM_RelatorioProdutosVendidos
             PCL.Margins.Right = 5
             PCL.CreateDocument()
             PCL.ShowPreviewDialog()
+            PCL.PrintingSystem.Dispose()
+            PCL.Dispose()
 
             PrintRelatorio = True
         Catch ex As Exception

@@ -413,6 +413,8 @@ Public Class FRM_RelatorioProdutosVendidosPorSetor
             Link.CreateDocument()
 
             Link.ShowPreviewDialog()
+            ps.Dispose()
+            Link.Dispose()
             Retorno = False
 
 

@@ -193,6 +193,8 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
             pcl.CreateDocument()
             ' The preview is modal, so True is returned only after the dialog closes.
             pcl.ShowPreviewDialog()
+            pcl.PrintingSystem.Dispose()
+            pcl.Dispose()
 
             RetSeleciona = True
 

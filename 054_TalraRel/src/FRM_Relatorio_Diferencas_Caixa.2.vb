@@ -340,6 +340,8 @@ Partial Public Class FRM_Relatorio_Diferencas_Caixa
                 .ShowPreviewDialog()
 
             End With
+            printableComponentLink1.PrintingSystem.Dispose()
+            printableComponentLink1.Dispose()
 
             PrintRelatorio = True
 

@@ -205,6 +205,8 @@ Public Class FRM_Relatorio_FidelidadeWeb
             link.Margins.Left = 5
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
             PrintRelatorioFRM = True
         Catch ex As Exception
             MontaMsgErro(ex.Message, True)

@@ -403,6 +403,8 @@ Partial Public Class FRM_Relatorio_Transferencia_Estoque_Lojas
             ' The document must be built before the preview can show it.
             report.CreateDocument()
             report.ShowPreviewDialog()
+            pcs.Dispose()
+            report.Dispose()
 
             PrintRelatorio = True
 

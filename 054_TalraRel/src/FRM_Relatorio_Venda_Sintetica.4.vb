@@ -135,6 +135,8 @@ Partial Public Class FRM_Relatorio_Venda_Sintetica
             link.Margins.Left = 5
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
         End Try

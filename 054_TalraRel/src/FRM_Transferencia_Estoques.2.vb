@@ -181,6 +181,8 @@ Partial Public Class FRM_Transferencia_Estoques
                 printableComponentLink1.ShowPreviewDialog()
 
             End If
+            printingSystem1.Dispose()
+            printableComponentLink1.Dispose()
 
 
 

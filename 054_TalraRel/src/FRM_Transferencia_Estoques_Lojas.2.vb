@@ -227,6 +227,8 @@ Partial Public Class FRM_Transferencia_Estoques_Lojas
             Else
                 pc.ShowPreviewDialog()
             End If
+            pc.PrintingSystem.Dispose()
+            pc.Dispose()
 
             ImprimeProdutos = True
 

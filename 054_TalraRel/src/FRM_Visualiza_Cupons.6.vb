@@ -462,6 +462,8 @@ R:
             link.Landscape = True
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
             Return True
         Catch ex As Exception

@@ -325,6 +325,8 @@ Partial Public Class FRM_Inventario
                     link1.ShowPreviewDialog()
                 End If
             End If
+            _printing.Dispose()
+            link1.Dispose()
             ' Puts the screen columns back after printing the counting sheet, so the grid again
             ' shows stock, difference and value.
             If DimensionouPrint = True Then

@@ -295,6 +295,8 @@ Partial Public Class FRM_RelatorioComprasProdutosPedidoEntregue
             link0.Landscape = True
             link0.CreateDocument()
             link0.ShowPreviewDialog()
+            link0.PrintingSystem.Dispose()
+            link0.Dispose()
 
             PrintRelatorioFRM = True
 

@@ -382,6 +382,8 @@ Public Class FRM_Relatorio_Estoque_Auxiliar
 
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
             PrintRelatorioFRM = True
         Catch ex As Exception

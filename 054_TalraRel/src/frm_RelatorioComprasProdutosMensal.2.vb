@@ -224,6 +224,8 @@ Partial Public Class FRM_RelatorioComprasProdutosMensal
             printableComponentLink1.PrintingSystem.ShowMarginsWarning = False
             printableComponentLink1.CreateDocument()
             printableComponentLink1.ShowPreviewDialog()
+            printableComponentLink1.PrintingSystem.Dispose()
+            printableComponentLink1.Dispose()
         Catch ex As Exception
             MsgBox("Erro: " + ex.Message)
         End Try
