@@ -243,6 +243,8 @@ Partial Public Class FRM_Consulta_Orcamento
                     MsgBox("Orçamento enviado por e-mail!", MsgBoxStyle.Information, Config.paf_nome)
                 End If
             End If
+            link.PrintingSystem.Dispose()
+            link.Dispose()
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", True)
         End Try

@@ -68,6 +68,8 @@ Partial Public Class FRM_Consulta_Pedido_Venda
             link.PageHeaderFooter = phfArea
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", True)
@@ -126,6 +128,8 @@ Partial Public Class FRM_Consulta_Pedido_Venda
 
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", True)

@@ -475,6 +475,8 @@ Partial Public Class FRM_Pedido
 
                     Link.CreateDocument()
                     Link.ShowPreviewDialog()
+                    Link.PrintingSystem.Dispose()
+                    Link.Dispose()
 
                     If pedidoRelatorio.DespesaServico > 0 Then
                         'Se ja estava na lista de itens, significa que ja foi impresso pela taxa
