@@ -137,6 +137,8 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             Else
                 pcl.ShowPreviewDialog()
             End If
+            pcl.PrintingSystem.Dispose()
+            pcl.Dispose()
             ImprimeGrade = True
         Catch ex As Exception
             Dim ErrorMsg As String

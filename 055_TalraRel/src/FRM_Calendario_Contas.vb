@@ -604,6 +604,8 @@ Public Class FRM_Calendario_Contas
             Else
                 Link.ShowPreviewDialog()
             End If
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
 
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)

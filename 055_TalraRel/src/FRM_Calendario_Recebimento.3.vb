@@ -499,6 +499,8 @@ Partial Public Class FRM_Calendario_Recebimento
             Else
                 Relatorio.ShowPreviewDialog()
             End If
+            Relatorio.PrintingSystem.Dispose()
+            Relatorio.Dispose()
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)

@@ -332,6 +332,8 @@ Partial Public Class FRM_Cheques_Recebidos
             link.Margins.Top = 110
             link.CreateDocument()
             link.ShowPreviewDialog()
+            ps.Dispose()
+            link.Dispose()
 
             PrintRelatorio = True
             Exit Function

@@ -286,6 +286,8 @@ Partial Public Class FRM_Cotacao_Preco
             Else
                 link1.ShowPreviewDialog()
             End If
+            printingSystem.Dispose()
+            link1.Dispose()
 
         Catch ex As Exception
             MontaMsgErro(ex.Message, True)

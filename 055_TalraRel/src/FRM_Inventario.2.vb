@@ -389,6 +389,8 @@ Partial Public Class FRM_Inventario
                     p_InvAtual.ShowPreviewDialog()
                 End If
             End If
+            p_InvAtual.PrintingSystem.Dispose()
+            p_InvAtual.Dispose()
 
             ' The normal layout is restored only when the switch above succeeded, so a refused or
             ' failed switch leaves the columns as they were.

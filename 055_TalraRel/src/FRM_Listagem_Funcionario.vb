@@ -267,6 +267,8 @@ Partial Public Class FRM_Listagem_Funcionario
 
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
             Retorno = True
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)

@@ -342,6 +342,8 @@ Public Class FRM_Listagem_Pontos_Franquias
             Else
                 Link.ShowPreviewDialog()
             End If
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
             PrintGridControl = True
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)

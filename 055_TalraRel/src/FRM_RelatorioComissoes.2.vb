@@ -515,6 +515,8 @@ Private Sub GridView1_EndGrouping(ByVal sender As Object, ByVal e As System.Even
 
             printableComponentLink.CreateDocument()
             printableComponentLink.ShowPreviewDialog()
+            printableComponentLink.PrintingSystem.Dispose()
+            printableComponentLink.Dispose()
 
             PrintProduto80Col = True
             Exit Function

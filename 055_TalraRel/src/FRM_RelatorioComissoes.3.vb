@@ -61,6 +61,8 @@ Partial Public Class FRM_RelatorioComissoes
             MyLink.Margins.Top = 100
             MyLink.CreateDocument()
             MyLink.ShowPreviewDialog()
+            MyPS.Dispose()
+            MyLink.Dispose()
 
             ' ShowPreviewDialog is modal, so this is reached only after the preview closes without
             ' an exception.

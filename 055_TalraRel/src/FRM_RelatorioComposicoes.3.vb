@@ -344,6 +344,8 @@ Partial Public Class FRM_RelatorioComposicoes
                 pcl.Margins.Top = 110
                 pcl.CreateDocument()
                 pcl.ShowPreviewDialog()
+                pcl.PrintingSystem.Dispose()
+                pcl.Dispose()
 
             Catch ex As Exception
                 MsgBox("Erro: " & ex.Message)
@@ -381,6 +383,8 @@ Partial Public Class FRM_RelatorioComposicoes
                 pcl.Margins.Top = 100
                 pcl.CreateDocument()
                 pcl.ShowPreviewDialog()
+                pcl.PrintingSystem.Dispose()
+                pcl.Dispose()
 
             Catch ex As Exception
                 MsgBox("Erro: " & ex.Message)

@@ -288,6 +288,8 @@ Partial Public Class FRM_RelatorioComprasFornecedoresMensal
             PS.ShowMarginsWarning = False
             P.CreateDocument()
             P.ShowPreviewDialog()
+            PS.Dispose()
+            P.Dispose()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
         End Try

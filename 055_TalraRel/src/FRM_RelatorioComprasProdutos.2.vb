@@ -309,6 +309,8 @@ Partial Public Class FRM_RelatorioComprasProdutos
             link.Margins.Top = 110
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)

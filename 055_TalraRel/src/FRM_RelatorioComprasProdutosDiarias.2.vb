@@ -262,6 +262,8 @@ Partial Public Class FRM_RelatorioComprasProdutosDiarias
             compositeLink.Margins.Top = 110
             compositeLink.CreateDocument()
             compositeLink.ShowPreviewDialog()
+            compositeLink.PrintingSystem.Dispose()
+            compositeLink.Dispose()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
         End Try

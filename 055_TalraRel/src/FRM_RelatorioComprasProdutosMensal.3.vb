@@ -290,6 +290,8 @@ Partial Public Class FRM_RelatorioComprasProdutosMensal
                 Link.PrintingSystem.ShowMarginsWarning = False
                 Link.CreateDocument()
                 Link.ShowPreviewDialog()
+                Storage.Dispose()
+                Link.Dispose()
 
             Catch ex As Exception
                 MsgBox("Erro: " & ex.Message)

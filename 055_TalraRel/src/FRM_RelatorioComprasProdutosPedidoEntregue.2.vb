@@ -374,6 +374,8 @@ Partial Public Class FRM_RelatorioComprasProdutosPedidoEntregue
             ' and which columns are visible.
             Link1.CreateDocument()
             Link1.ShowPreviewDialog()
+            Link1.PrintingSystem.Dispose()
+            Link1.Dispose()
             Retorno = True
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)

@@ -420,6 +420,8 @@ Partial Public Class FRM_RelatorioProdutosVendidos
             Link.CreateDocument()
 
             Link.ShowPreviewDialog()
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
 
             retorno = True
 

@@ -137,6 +137,8 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
                 link.Landscape = True
                 link.CreateDocument()
                 link.ShowPreviewDialog()
+                link.PrintingSystem.Dispose()
+                link.Dispose()
                 Result = True
             End If
         Catch ex As Exception

@@ -417,6 +417,8 @@ Partial Public Class FRM_Relatorio_Diferencas_Caixa
             ' The document must be created before the preview can show it.
             PrintableComponentLink1.CreateDocument()
             PrintableComponentLink1.ShowPreviewDialog()
+            PrintableComponentLink1.PrintingSystem.Dispose()
+            PrintableComponentLink1.Dispose()
 
             RBoolean = True
 

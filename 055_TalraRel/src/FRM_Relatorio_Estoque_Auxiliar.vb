@@ -262,6 +262,8 @@ Public Class FRM_Relatorio_Estoque_Auxiliar
 
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
             RetornoPro = True
 

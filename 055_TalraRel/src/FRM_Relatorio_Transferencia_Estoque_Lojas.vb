@@ -362,6 +362,8 @@ Partial Public Class FRM_Relatorio_Transferencia_Estoque_Lojas
             link.Landscape = True
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
             Ok = True
         Catch ex As Exception

@@ -190,6 +190,8 @@ Partial Public Class FRM_Transferencia_Estoques
             Else
                 Linkit.ShowPreviewDialog()
             End If
+            Linkit.PrintingSystem.Dispose()
+            Linkit.Dispose()
         Catch Excp As Exception
             UsarCLS.MontaMsgErro(Excp.Message, True)
             UsarCLS.MontaInsertErro(Excp.Message)

@@ -240,6 +240,8 @@ Partial Public Class FRM_Transferencia_Estoques_Lojas
             Else
                 link1.ShowPreviewDialog()
             End If
+            link1.PrintingSystem.Dispose()
+            link1.Dispose()
 
 
             ImprimeProdutos = True

@@ -55,6 +55,8 @@ Partial Public Class FRM_Visualiza_Cupons
 
             'Exibir o preview do documento
             printLink.ShowPreviewDialog()
+            printLink.PrintingSystem.Dispose()
+            printLink.Dispose()
 
             Resposta = True
 
