@@ -294,11 +294,11 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
     Private Function AdicionaProdutosFornecedor() As Boolean
         AdicionaProdutosFornecedor = False
+        Dim myConnection As SqlClient.SqlConnection = Nothing
         Try
             Dim DataReader As SqlClient.SqlDataReader
             Dim Comando As String
             Dim Cmd As SqlClient.SqlCommand
-            Dim myConnection As SqlClient.SqlConnection
             Dim Achou As Boolean
 
             Comando = "SELECT R.[Fornecedor], SUM(R.[Preço]*R.Quantidade) 'Valor' "
@@ -309,7 +309,6 @@ Partial Public Class FRM_RelatorioResumoMovimento
             myConnection = New SqlClient.SqlConnection(ConexaoFuncoesDados)
             Cmd = New SqlClient.SqlCommand(Comando, myConnection)
             myConnection.Open()
-            Try
             DataReader = Cmd.ExecuteReader
             Do While DataReader.Read
                 LinhaDataRow = DataTable_Resumo.NewRow
@@ -324,15 +323,15 @@ Partial Public Class FRM_RelatorioResumoMovimento
                 Achou = True
             Loop
             DataReader.Close()
-            Finally
             myConnection.Close()
-            End Try
 
             AdicionaProdutosFornecedor = True
 
         Catch ex As Exception
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
+        Finally
+            If myConnection IsNot Nothing Then myConnection.Close()
         End Try
     End Function
 End Class

@@ -7,6 +7,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
     Private Function AdicionaProdutosSetor() As Boolean
         Dim Retorno As Boolean = False
+        Dim con As SqlConnection = Nothing
         Try
             Dim valor As String
             ' Each line's Quantidade*Preço is cut to 2 decimals before summing, because ROUND with
@@ -21,7 +22,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             ' The statement is written to the file before it runs, so the file holds it even when
             ' execution fails.
             FuncoesDados.Grava_Arquivo_Texto("C:\Ms\Misterchefnet\Comando.txt", valor)
-            Using con As New SqlConnection(FuncoesDados.ConexaoFuncoesDados)
+            con = New SqlConnection(FuncoesDados.ConexaoFuncoesDados)
             Dim cmd As New SqlCommand(valor, con)
 
             con.Open()
@@ -58,11 +59,12 @@ Partial Public Class FRM_RelatorioResumoMovimento
             con.Close()
             ' A query with no rows still returns True and adds nothing.
             Return True
-            End Using
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
             Return Retorno
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
     End Function
 
