@@ -225,7 +225,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             ' A coupon count of 0 is shown as zero in place of the division's result.
             valorTicket = FormataPreco(CDblMister(Valor_Produto) / CDblMister(QuantidadeComanda))
 
-            If valorTicket = "NaN (Não é u" OrElse CDblMister(QuantidadeComanda) = 0 Then
+            If CDblMister(QuantidadeComanda) = 0 Then
                 LinhaDataRow("Mulher") = FormataPreco(0)
             Else
                 ' The ticket average is written to "Mulher", while PRODUTOS uses "Valor" and
@@ -380,7 +380,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             ' Valor_Produto holds the single SUM row from the products query, and ValorComanda
             ' holds the summed daily counts.
             ValorTicket = FormataPreco(CDblMister(Valor_Produto) / CDblMister(ValorComanda))
-            If ValorTicket = "NaN (Não é u" OrElse CDblMister(ValorComanda) = 0 Then
+            If CDblMister(ValorComanda) = 0 Then
                 LinhaDataRow("Mulher") = FormataPreco(0)
             Else
                 LinhaDataRow("Mulher") = ValorTicket
@@ -520,7 +520,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             ' coupon count of zero is shown as zero.
             valorTicket = FormataPreco(CDblMister(Valor_Produto) / CDblMister(QuantidadeComanda))
 
-            If valorTicket = "NaN (Não é u" OrElse CDblMister(QuantidadeComanda) = 0 Then
+            If CDblMister(QuantidadeComanda) = 0 Then
                 LinhaDataRow("Mulher") = FormataPreco(0)
             Else
                 LinhaDataRow("Mulher") = valorTicket
@@ -666,7 +666,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
             ' The products sum over the summed daily coupon counts gives the FRANQUIA 2 average
             ' ticket. A coupon count of 0 is shown as zero.
             ValorTicket = FormataPreco(CDblMister(Valor_Produto) / CDblMister(ValorComanda))
-            If ValorTicket = "NaN (Não é u" OrElse CDblMister(ValorComanda) = 0 Then
+            If CDblMister(ValorComanda) = 0 Then
                 LinhaDataRow("Mulher") = FormataPreco(0)
             Else
                 LinhaDataRow("Mulher") = ValorTicket
