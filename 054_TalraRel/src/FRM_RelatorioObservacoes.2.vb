@@ -77,12 +77,9 @@ Partial Public Class FRM_RelatorioObservacoes
             Me.Cursor = Cursors.WaitCursor
             If VerificaUmaLojaSelecionada(GridView5) = False Then
                 ' Forcing MarcarTodos to False makes MarcaDesmarca clear every store and reset the
-                ' button caption. This has to happen before DataSource is cleared, because the
-                ' loop walks the rows of GridView5.
+                ' button caption. The store list stays, so one store can be chosen again.
                 MarcarTodos = False
                 MarcaDesmarca()
-                GridControlLojas.DataSource = Nothing
-                CarregaLojasRelatorios(GridControlLojas)
                 Me.Cursor = Cursors.Default
                 Exit Function
             End If
