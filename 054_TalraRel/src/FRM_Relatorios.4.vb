@@ -38,9 +38,9 @@ Partial Public Class FRM_Relatorios
                     Else
                         ' Each Case is its own block scope, so every branch can declare its own
                         ' local named relatorio without a clash.
-                        Using relatorio As New FRM_RelatorioProdutosVendidos
-                            relatorio.ShowDialog()
-                        End Using
+                        Dim relatorio As New FRM_RelatorioProdutosVendidos
+                        relatorio.ShowDialog()
+                        relatorio.Dispose()
                     End If
                 Case "2"
                     If ComCLS.acessoConfirma("COMISSÕES POR PERÍODO", Config.ConfigUsuarioCodigo, Config.ConfigGuidUsuario, 0, 0, 0, 1, False) = False Then
