@@ -417,29 +417,6 @@ Partial Public Class FRM_Vendas_Entrega
                                 End If
 
                             End If
-                            GoTo 15
-
-                            ' Every branch above, including the emergency jump, continues at
-                            ' label 15, so the report is not sent to the ECF a second time.
-                            If UsarECF.ImprimeRelatorioGerencialECF(Configuracoes.Config.Config_Perifericos_Modelo_ECF,
-                                                                    FuncoesDados.ComCLS.TextoCaixaECF,
-                                                                    "Informativos",
-                                                                    Configuracoes.Config.ConfigEstado,
-                                                                    FuncoesDados.ComCLS.comTempECF,
-                                                                    Configuracoes.Config.Config_Perifericos_Serie_ECF,
-                                                                    Configuracoes.Config.ConexaoDadosLocal,
-                                                                    Configuracoes.Config.Config_Data_Movimento_ECF,
-                                                                    Configuracoes.Config.CaixaNumero,
-                                                                    ConfigLoja,
-                                                                    Configuracoes.Config.Config_Perifericos_Numero_ECF,
-                                                                    True,
-                                                                    ComCLS.Verifica_GECF_Remoto,
-                                                                    True,
-                                                                    "") = False Then
-                                If MsgBox("Erro ao imprimir Troco para Entrega no ECF, deseja continuar mesmo assim ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, Configuracoes.Config.paf_nome) = MsgBoxResult.No Then
-                                    Return False
-                                End If
-                            End If
 15:
                         End If
                     End If
