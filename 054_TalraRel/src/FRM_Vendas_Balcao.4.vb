@@ -321,7 +321,6 @@ ExecutaInsert:
                         End If
                     End If
 
-VendeItem:
                     'insere o item na mesa
                     If Not VendeItemProduto(True, True) Then
                         txtInputDado.Focus()

@@ -407,8 +407,6 @@ ProdutoEscolhido:
 
                     End If
 
-VendeProduto:
-
                     ' On failure the mode stays unchanged, so the same item can be retried.
                     If Not VendeItemProduto(True, False, True, False, 0, 0D, "", Nothing) Then
                         Me.txtInputDado.Focus()
