@@ -20,7 +20,7 @@ Partial Public Class FRM_Vendas_Entrega
         UsarTEF.Resposta_Negativa_TEF = Nullo
         Try
 
-            ' Pending window messages are processed before the blocking wait below, so the screen
+            ' Pending window messages are processed before the wait below, so the screen
             ' repaints first.
             Application.DoEvents()
             UsarTEF.Limpa_Arquivos_TEF(TipoTef)
