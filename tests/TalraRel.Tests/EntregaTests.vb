@@ -62,10 +62,6 @@ Public Class EntregaTests
     ' a phone order for the seeded customer, found by its phone, one pizza, closed with cash on the
     ' payment screen, on the delivery screen as Vendas opens it
     Private Shared Function PedidoPeloTelefone(ByRef total As String, ByRef prompt As String) As List(Of String)
-        ComCLS.FrmVenda = "Entrega"
-        ' the operator's session on this terminal and the open register, as the start leaves them
-        Tela.Sessao()
-        Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE ENTREGA', '1', 29)")
         ' a store that prints the order at dispatch and issues its receipt when the driver returns
         Ambiente.Consulta("UPDATE [Configurações Entrega] SET [Imprimir Cupom na Expedição] = 1")
         ' the payment screen: Enter on the empty value fills the amount due, Enter adds it in cash,
@@ -84,7 +80,25 @@ Public Class EntregaTests
                                    End Sub
         pagamento.Start()
         Dim fim As String = ""
-        Dim mensagens = Tela.Abre(Of FRM_Vendas_Entrega)(Sub() FuncoesDados.FrmVendaEntrega(Nothing, False),
+        Dim mensagens = PedidoComUmaPizza(
+            Sub(t)
+                Digita(t, Nothing)         ' ends the order: the payment screen
+                fim = CType(Tela.Membro(t, "lblOperacoes"), Control).Text
+            End Sub)
+        pagamento.Dispose()
+        total = devido
+        prompt = fim
+        Return mensagens
+    End Function
+
+    ' the seeded customer's order, found by his phone, with one pizza entered on the delivery
+    ' screen as Vendas opens it; then <passos>
+    Private Shared Function PedidoComUmaPizza(ByVal passos As Action(Of FRM_Vendas_Entrega)) As List(Of String)
+        ComCLS.FrmVenda = "Entrega"
+        ' the operator's session on this terminal and the open register, as the start leaves them
+        Tela.Sessao()
+        Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE ENTREGA', '1', 29)")
+        Return Tela.Abre(Of FRM_Vendas_Entrega)(Sub() FuncoesDados.FrmVendaEntrega(Nothing, False),
             Sub(t)
                 Try
                     Dim ate = Date.Now.AddSeconds(20)
@@ -95,16 +109,17 @@ Public Class EntregaTests
                     Digita(t, "1133339901")    ' the customer
                     Digita(t, "999011")        ' code
                     Digita(t, Nothing)         ' quantity 1
-                    Digita(t, Nothing)         ' ends the order: the payment screen
-                    fim = CType(Tela.Membro(t, "lblOperacoes"), Control).Text
+                    passos(t)
                 Finally
                     t.GetType().GetField("AllowClose", Tela.Flags).SetValue(t, True)
                 End Try
             End Sub)
-        pagamento.Dispose()
-        total = devido
-        prompt = fim
-        Return mensagens
+    End Function
+
+    ' the pizzas on this terminal's open delivery order
+    Private Shared Function PizzasNoPedido() As Decimal
+        Dim soma = Ambiente.Consulta("SELECT SUM([Quantidade]) FROM [Movimentação] WHERE [Mesa] = " & (-CInt(Config.TerminalNumero)) & " AND [Código Produto] = 999011").Rows(0)(0)
+        Return If(IsDBNull(soma), 0D, CDec(soma))
     End Function
 
     ' the prompt's Enter, as the operator presses it on the delivery screen
@@ -149,31 +164,14 @@ Public Class EntregaTests
     <Fact>
     Public Sub QuantidadeMaximaContaOQueOPedidoJaTem()
         Ambiente.Consulta("UPDATE [Estoque] SET [Quantidade Venda] = 2 WHERE [Código Produto] = 999011")
-        ComCLS.FrmVenda = "Entrega"
-        ' the operator's session on this terminal and the open register, as the start leaves them
-        Tela.Sessao()
-        Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE ENTREGA', '1', 29)")
         Dim prompt As String = "", lancado As Decimal = 0
         Try
-            Dim mensagens = Tela.Abre(Of FRM_Vendas_Entrega)(Sub() FuncoesDados.FrmVendaEntrega(Nothing, False),
+            Dim mensagens = PedidoComUmaPizza(
                 Sub(t)
-                    Try
-                        Dim ate = Date.Now.AddSeconds(20)
-                        While CType(Tela.Membro(t, "lblOperacoes"), Control).Text <> "Telefone" AndAlso Date.Now < ate
-                            Application.DoEvents()
-                            Threading.Thread.Sleep(50)
-                        End While
-                        Digita(t, "1133339901")    ' the customer
-                        Digita(t, "999011")        ' code
-                        Digita(t, Nothing)         ' quantity 1
-                        Digita(t, "999011")        ' the same pizza again
-                        Digita(t, "2")             ' 1 + 2, above the maximum of 2
-                        prompt = CType(Tela.Membro(t, "lblOperacoes"), Control).Text
-                        Dim soma = Ambiente.Consulta("SELECT SUM([Quantidade]) FROM [Movimentação] WHERE [Mesa] = " & (-CInt(Config.TerminalNumero)) & " AND [Código Produto] = 999011").Rows(0)(0)
-                        If Not IsDBNull(soma) Then lancado = CDec(soma)
-                    Finally
-                        t.GetType().GetField("AllowClose", Tela.Flags).SetValue(t, True)
-                    End Try
+                    Digita(t, "999011")        ' the same pizza again
+                    Digita(t, "2")             ' 1 + 2, above the maximum of 2
+                    prompt = CType(Tela.Membro(t, "lblOperacoes"), Control).Text
+                    lancado = PizzasNoPedido()
                 End Sub)
             Assert.True(mensagens.Any(Function(m) m.Contains("supera a quantidade máxima")), String.Join(" / ", mensagens))
             Assert.Equal("Quantidade", prompt)
@@ -189,34 +187,18 @@ Public Class EntregaTests
     <Fact>
     Public Sub AtalhoSemQuantidadeRecusaAlemDaMaxima()
         Ambiente.Consulta("UPDATE [Estoque] SET [Quantidade Venda] = 1, [Tecla Terminal] = 'Q' WHERE [Código Produto] = 999011")
-        ComCLS.FrmVenda = "Entrega"
-        Tela.Sessao()
-        Ambiente.Consulta("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(minute, -5, GETDATE()), 100, 'TESTE ENTREGA', '1', 29)")
         Dim lancado As Decimal = 0
         Try
-            Dim mensagens = Tela.Abre(Of FRM_Vendas_Entrega)(Sub() FuncoesDados.FrmVendaEntrega(Nothing, False),
+            Dim mensagens = PedidoComUmaPizza(
                 Sub(t)
+                    Config.Config_Vendas_Atalho_Sem_Quantidade = True
                     Try
-                        Dim ate = Date.Now.AddSeconds(20)
-                        While CType(Tela.Membro(t, "lblOperacoes"), Control).Text <> "Telefone" AndAlso Date.Now < ate
-                            Application.DoEvents()
-                            Threading.Thread.Sleep(50)
-                        End While
-                        Digita(t, "1133339901")    ' the customer
-                        Digita(t, "999011")        ' code
-                        Digita(t, Nothing)         ' quantity 1
-                        Config.Config_Vendas_Atalho_Sem_Quantidade = True
-                        Try
-                            t.GetType().GetMethod("AnalisaTeclaAtalho", Tela.Flags).Invoke(t, {"Q"})
-                            Application.DoEvents()
-                        Finally
-                            Config.Config_Vendas_Atalho_Sem_Quantidade = False
-                        End Try
-                        Dim soma = Ambiente.Consulta("SELECT SUM([Quantidade]) FROM [Movimentação] WHERE [Mesa] = " & (-CInt(Config.TerminalNumero)) & " AND [Código Produto] = 999011").Rows(0)(0)
-                        If Not IsDBNull(soma) Then lancado = CDec(soma)
+                        t.GetType().GetMethod("AnalisaTeclaAtalho", Tela.Flags).Invoke(t, {"Q"})
+                        Application.DoEvents()
                     Finally
-                        t.GetType().GetField("AllowClose", Tela.Flags).SetValue(t, True)
+                        Config.Config_Vendas_Atalho_Sem_Quantidade = False
                     End Try
+                    lancado = PizzasNoPedido()
                 End Sub)
             Assert.True(lancado = 1D, lancado & ": " & String.Join(" / ", mensagens))
             Assert.True(mensagens.Any(Function(m) m.Contains("supera a quantidade máxima")), String.Join(" / ", mensagens))
