@@ -40,12 +40,7 @@ Public Class Vendas4Tests
             Sub(t)
                 Try
                     For Each p In {Produto1, Produto2}
-                        CType(Membro(t, "txtInputDado"), Control).Text = CStr(p)
-                        t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
-                        t.AnalisaEnter(False)
-                        Application.DoEvents()
-                        t.AnalisaEnter(False)
-                        Application.DoEvents()
+                        Lanca(t, p)
                     Next
                     passos(t)
                 Finally
@@ -53,6 +48,16 @@ Public Class Vendas4Tests
                 End Try
             End Sub)
     End Function
+
+    ' one unit of the product on the counter sale: its code, Enter, and Enter on the quantity
+    Private Shared Sub Lanca(ByVal t As FRM_Vendas_Balcao, ByVal produto As Integer)
+        CType(Membro(t, "txtInputDado"), Control).Text = CStr(produto)
+        t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
+        t.AnalisaEnter(False)
+        Application.DoEvents()
+        t.AnalisaEnter(False)
+        Application.DoEvents()
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Limpa()
@@ -161,12 +166,7 @@ Public Class Vendas4Tests
         Ambiente.Consulta("UPDATE [Estoque] SET [Quantidade Venda] = 2 WHERE [Código Produto] = " & Produto1)
         Dim mensagens = Balcao(Sub(t)
                                    For vez = 1 To 2
-                                       CType(Membro(t, "txtInputDado"), Control).Text = CStr(Produto1)
-                                       t.GetType().GetMethod("SelecionaProdutoDigitado", Flags).Invoke(t, Nothing)
-                                       t.AnalisaEnter(False)
-                                       Application.DoEvents()
-                                       t.AnalisaEnter(False)
-                                       Application.DoEvents()
+                                       Lanca(t, Produto1)
                                    Next
                                End Sub)
         Dim soma = Ambiente.Consulta("SELECT SUM([Quantidade]) FROM [Movimentação] WHERE [Código Produto] = " & Produto1)
