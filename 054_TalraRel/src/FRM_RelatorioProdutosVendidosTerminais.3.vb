@@ -52,8 +52,6 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
             GridView2.GroupSummary.Add(SummaryItemType.Sum, "Total", ColCodigo, "{0:n2}")
         End If
         ColCodigo.Visible = True
-        ' Comprimento is only recalculated further down, where this width is set again.
-        ColCodigo.Width = Comprimento
         ColCodigo.VisibleIndex = 1 + Indice
         Indice += 1
         TotalColunas = 0
