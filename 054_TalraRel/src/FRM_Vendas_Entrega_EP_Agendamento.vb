@@ -5,6 +5,9 @@ Public Class FRM_Vendas_Entrega_EP_Agendamento
     'C_ - CONTROLE PARA FECHAR FORMULÁRIO
     Dim CloseAllowFRM As Boolean
 
+    'C_ - CONTROLE DO FOCO INICIAL NA DATA DE AGENDAMENTO
+    Dim FocoInicialAgenda As Boolean
+
     'C_ - DATASET PARA ADICIONAR TEMPO DE ESPERA 
     Dim DsTempo As DataSet
     Dim DsPgto As DataSet
@@ -433,7 +436,16 @@ Public Class FRM_Vendas_Entrega_EP_Agendamento
             End If
 
             'A_ - Ultrapassou o valor do pedido ?
-            If FuncoesDados.CDbl2(Me.ColValor.SummaryText) > FuncoesDados.CDbl2(objEP.ArmazenaValorPedido) Then
+            Dim somaPgto As Double = FuncoesDados.CDbl2(Me.ColValor.SummaryText) + FuncoesDados.CDbl2(Me.txtValor.Text)
+            If Me.cbFormaPgto.SelectedValue < 2 Then
+                For x As Integer = 0 To Me.GridView2.DataRowCount - 1
+                    If Me.GridView2.GetRowCellDisplayText(x, "Pagamento") = Me.cbFormaPgto.Text Then
+                        somaPgto = somaPgto - FuncoesDados.CDbl2(Me.GridView2.GetRowCellDisplayText(x, "Valor"))
+                        Exit For
+                    End If
+                Next
+            End If
+            If Math.Round(somaPgto, 2) > Math.Round(FuncoesDados.CDbl2(objEP.ArmazenaValorPedido), 2) Then
                 FuncoesDados.MontaMsgBox("O valor escolhido já ultrapassa o valor do pedido !", 2, Config.paf_nome)
                 Exit Sub
             End If
@@ -621,12 +633,13 @@ Public Class FRM_Vendas_Entrega_EP_Agendamento
     Private Sub FRM_Vendas_Entrega_EP_Agendamento_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
 
-            ' Paint fires on every repaint, so until payments cover the total, focus returns to
-            ' the date field each time the form is redrawn.
-            If FuncoesDados.CDbl2(Me.ColValor.SummaryText) >= FuncoesDados.CDbl2(objEP.ArmazenaValorPedido) Then
+            ' Paint fires on every repaint, so focus is sent to the date field only once, while
+            ' payments are still below the total.
+            If FocoInicialAgenda OrElse FuncoesDados.CDbl2(Me.ColValor.SummaryText) >= FuncoesDados.CDbl2(objEP.ArmazenaValorPedido) Then
                 Exit Sub
             End If
 
+            FocoInicialAgenda = True
             FuncoesDados.LimpaeFoco(txtDataAgenda, False)
 
         Catch ex As Exception
@@ -796,9 +809,11 @@ Public Class FRM_Vendas_Entrega_EP_Agendamento
             Exit Sub
         End If
 
-        ' The result is not checked. CloseFRM(True) skips the TEF check and closes only if
-        ' FinalizaPgtoEntrega left CloseAllowFRM True.
-        FinalizaPgtoEntrega()
+        ' A False result keeps the screen open. CloseFRM(True) skips the TEF check and closes
+        ' only if FinalizaPgtoEntrega left CloseAllowFRM True.
+        If Not FinalizaPgtoEntrega() Then
+            Exit Sub
+        End If
 
         CloseFRM(True)
 
