@@ -201,7 +201,7 @@ Public Class FRM_Vendas_Entrega_Mapa
 
                 ' Each field is assigned only when its column is not null. Clearing after every
                 ' row stops a null column from showing the previous row's value.
-                If PreechePedidos(ArmazenaPedido, ArmazenaTelefone, ArmazenaNome, ArmazenaEndereco, ArmazenaHora, ArmazenaTempo, ArmazenaSaida, ArmazenaHoraCombinada, ArmazenaEntregador, ArmazenaCliente, CInt(ArmazenaMinutos), ArmazenaImagem) = True Then
+                If PreechePedidos(ArmazenaPedido, ArmazenaTelefone, ArmazenaNome, ArmazenaEndereco, ArmazenaHora, ArmazenaTempo, ArmazenaSaida, ArmazenaHoraCombinada, ArmazenaEntregador, ArmazenaCliente, If(ArmazenaMinutos = "", 0, CInt(ArmazenaMinutos)), ArmazenaImagem) = True Then
                     LimpaPedido()
                 Else
                     CarregaPedidos = False
@@ -315,9 +315,10 @@ Public Class FRM_Vendas_Entrega_Mapa
                 ' Red once the agreed time has been reached or passed, orange when fewer than Dif
                 ' minutes remain, blue otherwise. With an agreed time of 20:30: at 20:27 three
                 ' minutes remain, so the row is orange; at 20:30 or later it is red; at 20:20 it
-                ' is blue. CDate throws when HoraCombinada is not a date, and the catch then
-                ' returns False.
-                If DateDiff(DateInterval.Minute, Now, CDate(HoraCombinada)) <= 0 Then
+                ' is blue. When HoraCombinada is not a date the row is blue.
+                If Not IsDate(HoraCombinada) Then
+                    L.ForeColor = Color.RoyalBlue
+                ElseIf DateDiff(DateInterval.Minute, Now, CDate(HoraCombinada)) <= 0 Then
                     L.ForeColor = Color.Red
                 ElseIf DateDiff(DateInterval.Minute, Now, CDate(HoraCombinada)) < Dif Then
                     L.ForeColor = Color.Orange
