@@ -271,7 +271,7 @@ Partial Class FRM_Vendas_Especiais
         Me.gcAdicional.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
         Me.gcAdicional.MainView = Me.GridView1
         Me.gcAdicional.Name = "gcAdicional"
-        Me.gcAdicional.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemMais, Me.RepositoryItemMenos, Me.RepositoryItemMemoEdit2})
+        Me.gcAdicional.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemMais, Me.RepositoryItemMenos, Me.RepositoryItemMemoEdit1})
         Me.gcAdicional.Size = New System.Drawing.Size(312, 425)
         Me.gcAdicional.TabIndex = 3
         Me.gcAdicional.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView1})
