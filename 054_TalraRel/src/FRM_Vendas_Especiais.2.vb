@@ -13,6 +13,8 @@ Partial Public Class FRM_Vendas_Especiais
 
 #Region "Declarações auxiliares"
 
+    Private fonteExibe As Drawing.Font
+
 #End Region
 
     Private Function ProximoRegistro(ByVal GridView As Object) As Boolean
@@ -74,11 +76,14 @@ Partial Public Class FRM_Vendas_Especiais
     Private Sub txtExibe_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtExibe.TextChanged
         Try
             ' Text longer than 66 characters switches to the smaller font.
+            Dim fonteAnterior As Drawing.Font = fonteExibe
             If txtExibe.Text.Length <= 66 Then
-                txtExibe.Font = New Drawing.Font("Arial", 18, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+                fonteExibe = New Drawing.Font("Arial", 18, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
             Else
-                txtExibe.Font = New Drawing.Font("Arial", 9.75, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+                fonteExibe = New Drawing.Font("Arial", 9.75, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
             End If
+            txtExibe.Font = fonteExibe
+            If fonteAnterior IsNot Nothing Then fonteAnterior.Dispose()
         Catch ex As Exception
 
         End Try
@@ -131,11 +136,11 @@ Partial Public Class FRM_Vendas_Especiais
                     ' return value.
                     Dim excecao As Boolean = Convert.ToBoolean(FuncoesDados.ComCLS.Retorno1)
                     ' A product flagged in Estoque as requiring a note opens the note screen for
-                    ' that row. Checking then moves on to the next row whether or not a note was
-                    ' entered.
+                    ' that row. Checking stops if the row still has no note afterwards.
                     If excecao And obsProd.Trim = String.Empty Then
                         MsgBox("Produto " & nome & " exige observação! Favor inserir observação!", MsgBoxStyle.Exclamation, Config.paf_nome)
                         ChamaTelaObs(I)
+                        If GridView1.GetRowCellDisplayText(I, "Observação").Trim = String.Empty Then Exit Function
                     End If
                 End If
             Next
