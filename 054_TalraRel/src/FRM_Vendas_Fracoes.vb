@@ -1057,6 +1057,7 @@ Public Class FRM_Vendas_Fracoes
         Catch ex As Exception
         Finally
             btnMenuCardapio.ShortCut = Shortcut.CtrlC
+            finalizando = False
         End Try
 
 
