@@ -67,7 +67,9 @@ Public Class FRM_Vendas_Mapa_Mesas
             MontaTela()
 
             'Carrega mapa
-            CarregaMapaMesas()
+            If (CarregaMapaMesas() = False) Then
+                Exit Function
+            End If
 
             'Process all outstanding Windows messages to avoid delay
             Application.DoEvents()
@@ -161,12 +163,10 @@ Public Class FRM_Vendas_Mapa_Mesas
     Private Function CarregaMapaMesas() As Boolean
 
         Try
-            Dim tConexao As New SqlConnection(Config.ConexaoDados)
-            Dim tComando As New SqlCommand("Execute MapaMesaCarregaMapa", tConexao)
-            tConexao.Open()
-            Dim tDataReader As SqlDataReader
-            tDataReader = tComando.ExecuteReader
             Dim Contador As Integer = 0
+            Using tConexao As New SqlConnection(Config.ConexaoDados), tComando As New SqlCommand("Execute MapaMesaCarregaMapa", tConexao)
+            tConexao.Open()
+            Using tDataReader As SqlDataReader = tComando.ExecuteReader
             While tDataReader.Read
                 Contador = Contador + 1
                 Dim CodigoDestino As Integer
@@ -190,6 +190,8 @@ Public Class FRM_Vendas_Mapa_Mesas
                     Exit While
                 End If
             End While
+            End Using
+            End Using
             ' Selecting the first item raises SelectedIndexChanged, which loads that item's
             ' products at once. On an empty map nothing is selected and the totals stay cleared.
             If (Contador > 0) Then
