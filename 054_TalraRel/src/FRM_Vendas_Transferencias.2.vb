@@ -330,7 +330,7 @@ Partial Public Class FRM_Vendas_Transferencias
     ''' arzSoma True moves quantity from Quantidade to Quantidade Transferida, and False moves it
     ''' back. Every branch keeps Quantidade + Quantidade Transferida = Quantidade Original.
     ''' </summary>
-    Private Sub FrmColuna(ByVal linha As Integer, ByVal arzSoma As Boolean, ByVal arzFilho As Boolean, Optional qtdAdicional As Integer = 0)
+    Private Sub FrmColuna(ByVal linha As Integer, ByVal arzSoma As Boolean, ByVal arzFilho As Boolean, Optional qtdAdicional As Double = 0)
         Try
             ' Zero means one unit per click. Add-ons pass their whole current quantity, so they
             ' move in one step.
@@ -418,18 +418,17 @@ Partial Public Class FRM_Vendas_Transferencias
 
     Private Sub VerificaAdicionais(ByVal arzCodPai As Decimal, ByVal arzSoma As Boolean, Optional ByVal arzGuid As String = Nothing)
         For i = 0 To GridView1.DataRowCount - 1
-            Dim Qtde As Integer
+            Dim Qtde As Double
 
             ' Add-ons are rows with the same GuidAdicional whose Código Adicional equals the
             ' parent's product code. Each one recurses into FrmColuna, which then looks for its
             ' own add-ons.
             If System.Convert.ToString(GridView1.GetRowCellValue(i, "GuidAdicional")) = arzGuid And Convert.ToDecimal(GridView1.GetRowCellValue(i, "Código Adicional")) = arzCodPai Then
                 If arzSoma Then
-                    ' Convert.ToInt16 rounds a fractional quantity to the nearest even integer, so
-                    ' 2.5 becomes 2.
-                    Qtde = System.Convert.ToInt16(GridView1.GetRowCellValue(i, "Quantidade"))
+                    ' A fractional quantity moves whole, so 2.5 moves 2.5.
+                    Qtde = System.Convert.ToDouble(GridView1.GetRowCellValue(i, "Quantidade"))
                 Else
-                    Qtde = System.Convert.ToInt16(GridView1.GetRowCellValue(i, "Quantidade Transferida"))
+                    Qtde = System.Convert.ToDouble(GridView1.GetRowCellValue(i, "Quantidade Transferida"))
                 End If
                 ' FrmSelect and FrmDivide read the focused row, not the index passed in, so focus
                 ' must move to the add-on first. Focus stays on the last add-on handled.
