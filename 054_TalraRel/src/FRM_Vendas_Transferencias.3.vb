@@ -14,10 +14,10 @@ Partial Public Class FRM_Vendas_Transferencias
     Private Sub btnOK_Touch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK_Touch.Click
 
         Try
-            ' Any exception from FinalizaEspecial is ignored without a message.
+            ' Any exception from FinalizaEspecial is shown in a message.
             FinalizaEspecial(False)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -30,6 +30,7 @@ Partial Public Class FRM_Vendas_Transferencias
                 ' Moves the focus one row below the first selected row and stops at the last row.
                 If GridView.GetSelectedRows()(0) + 1 <> GridView.RowCount Then
                     GridView.FocusedRowHandle = GridView.GetSelectedRows()(0) + 1
+                    bResultado = True
                 Else
                     bResultado = False
                     Exit Function
@@ -41,7 +42,7 @@ Partial Public Class FRM_Vendas_Transferencias
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-
+        Return bResultado
     End Function
 
 
