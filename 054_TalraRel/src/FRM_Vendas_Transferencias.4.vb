@@ -93,7 +93,7 @@ Partial Public Class FRM_Vendas_Transferencias
                         Dim dt As DataTable
                         dt = ComCLS.GetDataTable(Config.ConexaoDados, sql, True)
 
-                        If dt.Rows(0)("QtdDisponivel") = 0 Or dt.Rows(0)("QtdDisponivel") + item.QtdTransferida < pai.QtdTransferida Then
+                        If dt.Rows.Count = 0 OrElse (dt.Rows(0)("QtdDisponivel") = 0 Or dt.Rows(0)("QtdDisponivel") + item.QtdTransferida < pai.QtdTransferida) Then
                             MessageBox.Show(Me, "Quantidade de itens happy hour é menor que a quantidade de produto principal", Config.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             Return False
                         End If
@@ -107,6 +107,9 @@ Partial Public Class FRM_Vendas_Transferencias
                         dt = ComCLS.GetDataTable(Config.ConexaoDados, sql, True)
 
                         For Each row As DataRow In dt.Rows
+                            If pai.ItensPendente.Any(Function(p) p.CodigoProduto = CDbl(row("CodProdutoHappyHour")) AndAlso p.ContadorUnicoPai = CInt(row("ContadorUnico"))) Then
+                                Continue For
+                            End If
                             Dim transf As TransferenciaHappyHourFilho
                             transf = New TransferenciaHappyHourFilho
 
@@ -300,7 +303,7 @@ Partial Public Class FRM_Vendas_Transferencias
                         ' the parent's GuidNovo or GuidAdicionalTransferencia.
                         If ComCLS.RetornaConsulta(dsGuidAdicional, Config.ConexaoDados, "Select GuidAdicional from movimentação where mesa =" & crtNumero(NumeroDestino) & " and  [Código Produto] =" & C_CodProduto.ToString, False, True) Then
                             If dsGuidAdicional.Tables(0).Rows.Count > 0 Then
-                                GuidAdicionalTerceirização = Convert.ToString(dsGuidAdicional.Tables(0).Rows(0)("GuidAdicional"))
+                                GuidAdicional = Convert.ToString(dsGuidAdicional.Tables(0).Rows(0)("GuidAdicional"))
                             Else
                                 GuidAdicional = Guid.NewGuid().ToString()
                             End If
@@ -477,7 +480,7 @@ Partial Public Class FRM_Vendas_Transferencias
                             ' The destination GUID is kept only when a row exists and the grid's
                             ' Código Adicional is nonzero. Otherwise a new one is generated.
                             If dsGuidAdicional.Tables(0).Rows.Count > 0 And crtNumero(GridView1.GetRowCellDisplayText(i, "Código Adicional")) <> 0 Then
-                                GuidAdicionalTerceirização = Convert.ToString(dsGuidAdicional.Tables(0).Rows(0)("GuidAdicional"))
+                                GuidAdicional = Convert.ToString(dsGuidAdicional.Tables(0).Rows(0)("GuidAdicional"))
                             Else
                                 GuidAdicional = Guid.NewGuid().ToString()
                             End If
