@@ -154,7 +154,7 @@ Partial Public Class FRM_Vendas_Transferencias
                     ' example, with 2.5 left the integer text is "2", the code skips "2." and
                     ' parses "5", so the amount is rejected. With 3 left the tail is empty,
                     ' TryParse fails and intRestante stays 0, so the amount passes.
-                    Dim qtdeCasasItem As Integer = Convert.ToInt16(dblQuantidade)
+                    Dim qtdeCasasItem As Integer = Convert.ToInt16(Decimal.Truncate(dblQuantidade))
                     Dim qtdeCasasRestante As Integer = dblQuantidade.ToString().Length
                     Dim strQtdeItem As String = qtdeCasasItem.ToString()
                     Dim intRestante As Integer
@@ -168,7 +168,7 @@ Partial Public Class FRM_Vendas_Transferencias
                     ' A partial transfer is allowed only for an item not flagged "1/3" whose
                     ' remaining quantity is whole. In every other case the row goes back to
                     ' nothing transferred.
-                    If GridView1.GetRowCellValue(GridView1.FocusedRowHandle, "1/3") = False And intRestante = 0 Then
+                    If (GridView1.GetRowCellValue(GridView1.FocusedRowHandle, "1/3") = False And intRestante = 0) Or dblQtdeTransferida = 0 Then
                         GridView1.SetRowCellValue(GridView1.FocusedRowHandle, "Quantidade", GridView1.GetRowCellDisplayText(GridView1.FocusedRowHandle, "Quantidade Original"))
                         VerificaAdicionais(dblCodigoAdicional, False, Nothing)
                     Else
