@@ -206,6 +206,9 @@ Public Class FRM_Visualiza_Caixas
                 Return True
             Catch ex As Exception
                 MsgBox(ex.Message)
+            Finally
+                If conLinked IsNot Nothing Then conLinked.Dispose()
+                If con IsNot Nothing Then con.Dispose()
             End Try
             Return retorno
         Finally
