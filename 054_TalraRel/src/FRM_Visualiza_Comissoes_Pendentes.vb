@@ -70,13 +70,13 @@ Public Class FRM_Visualiza_Comissoes_Pendentes
     ''' </summary>
     Private Function ComissaoExibe(ByVal exibeApenasAgentes As Boolean) As Boolean
         ComissaoExibe = False
+        Dim Con As SqlClient.SqlConnection = Nothing
+        Dim dr As SqlClient.SqlDataReader = Nothing
         Try
             lblAguarde.Visible = True
             Cursor = Cursors.WaitCursor
             Dim cmd As SqlClient.SqlCommand
-            Dim Con As SqlClient.SqlConnection
             Dim ds As DataSet
-            Dim dr As SqlClient.SqlDataReader
             Dim Instancia As String
             Con = New SqlClient.SqlConnection(ConexaoDados)
             cmd = New SqlClient.SqlCommand("Execute CaixasemUso_Select", Con)
@@ -160,6 +160,8 @@ Public Class FRM_Visualiza_Comissoes_Pendentes
                             Dim dtr As SqlClient.SqlDataReader = Comando.ExecuteReader
                             Con2.Close()
                         Catch ex As Exception
+                        Finally
+                            Con2.Close()
                         End Try
 
                         'Instrução para produto vendido
@@ -183,6 +185,8 @@ Public Class FRM_Visualiza_Comissoes_Pendentes
                             Dim dtr As SqlClient.SqlDataReader = Comando2.ExecuteReader
                             Con3.Close()
                         Catch ex As Exception
+                        Finally
+                            Con3.Close()
                         End Try
 
                     End If
@@ -203,6 +207,8 @@ Public Class FRM_Visualiza_Comissoes_Pendentes
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
+            If dr IsNot Nothing Then dr.Close()
+            If Con IsNot Nothing Then Con.Close()
             lblAguarde.Visible = False
             Cursor = Cursors.Default
         End Try
