@@ -110,6 +110,7 @@ Partial Public Class FRM_Visualiza_Cupons
             FuncoesDados.ExportaRelatoriosExcel(GridControl2, "C:\Ms\MisterChefNet\Relatorios\", "VisualizaCupons.xls", "Arquivos Excel (*.xls)|*.xls")
 
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -123,6 +124,7 @@ Partial Public Class FRM_Visualiza_Cupons
 
             FuncoesDados.ExportaRelatoriosHTML(GridView2, "C:\Ms\MisterChefNet\Relatorios\", "VisualizaCupons.html", "Arquivos Texto (*.html)|*.html")
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -136,6 +138,7 @@ Partial Public Class FRM_Visualiza_Cupons
 
             FuncoesDados.ExportaRelatoriosTXT(GridView2, "C:\Ms\MisterChefNet\Relatorios\", "VisualizaCupons.txt", "Arquivos Texto (*.txt)|*.txt", "", True)
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
@@ -143,9 +146,9 @@ Partial Public Class FRM_Visualiza_Cupons
 
     Private Sub btnImprimirExtratoSatSelecionado_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnImprimirExtratoSatSelecionado.ItemClick
         Try
-            ' With no focused row the cell value is Nothing, so ToString throws and the empty
-            ' Catch ends the click without any message.
-            Dim chave As String = GridView2.GetRowCellValue(GridView2.FocusedRowHandle, ColunaChaveCFe).ToString()
+            ' With no focused row the cell value is Nothing, which converts to an empty key, so
+            ' the xml check below reports the missing file.
+            Dim chave As String = Convert.ToString(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, ColunaChaveCFe))
             Dim cancelado As String = GridView2.GetRowCellValue(GridView2.FocusedRowHandle, ColCancelado)
             Dim caminhoXml As String
 
@@ -171,6 +174,7 @@ Partial Public Class FRM_Visualiza_Cupons
             cupomSAT.GerarArquivoImpressao(caminhoXml, False, cancelado = "1", impressoraExtrato, True)
 
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
