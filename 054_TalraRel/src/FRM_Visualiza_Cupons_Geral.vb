@@ -177,10 +177,11 @@ Public Class FRM_Visualiza_Cupons_Geral
     Private Function CarregaPedidosAbertos() As Boolean
 
         CarregaPedidosAbertos = False
+        Dim cnx As SqlClient.SqlConnection = Nothing
 
         Try
 
-            Dim cnx As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
+            cnx = New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
             Dim scmd As SqlClient.SqlCommand
             Dim drCarreg As SqlClient.SqlDataReader
             Dim strSQL As String
@@ -282,6 +283,8 @@ Public Class FRM_Visualiza_Cupons_Geral
         Catch ex As Exception
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
+        Finally
+            If cnx IsNot Nothing Then cnx.Dispose()
         End Try
 
     End Function
@@ -289,11 +292,13 @@ Public Class FRM_Visualiza_Cupons_Geral
     Private Function CarregaPedidosRecebidos() As Boolean
 
         CarregaPedidosRecebidos = False
+        Dim cnxCaixa As SqlClient.SqlConnection = Nothing
+        Dim cnx As SqlClient.SqlConnection = Nothing
 
         Try
 
             Dim sInstanciaTeste As String
-            Dim cnxCaixa As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
+            cnxCaixa = New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
             ' Only the first column of [Caixas em Uso] is used, as drCaixa(0). Reordering that
             ' table's columns changes which value is treated as the register name.
             Dim sCmd As New SqlClient.SqlCommand("SELECT * FROM [Caixas em Uso] ORDER BY [Nome Caixa]", cnxCaixa)
@@ -323,7 +328,7 @@ Public Class FRM_Visualiza_Cupons_Geral
                     ' check on the register passes.
                     If ClassesMisterChefNet.BancoDados.Util.LinkedServer.linkedRemotoValida(drCaixa(0), sConn) Then
 
-                        Dim cnx As New SqlClient.SqlConnection(sConn)
+                        cnx = New SqlClient.SqlConnection(sConn)
                         Dim scmdPedido As SqlClient.SqlCommand
                         Dim drCarreg As SqlClient.SqlDataReader
                         Dim strSQL As String
@@ -430,6 +435,9 @@ Public Class FRM_Visualiza_Cupons_Geral
         Catch ex As Exception
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
+        Finally
+            If cnx IsNot Nothing Then cnx.Dispose()
+            If cnxCaixa IsNot Nothing Then cnxCaixa.Dispose()
         End Try
 
     End Function
