@@ -220,8 +220,9 @@ Public Class FRM_Visualiza_Mesa_Geral
     ''' </summary>
     Private Function CarregaPedidosRecebidos() As Boolean
         CarregaPedidosRecebidos = False
+        Dim cn As SqlConnection = Nothing
         Try
-            Dim cn As New SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
+            cn = New SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
             Dim sql = "SELECT * FROM [Caixas em Uso] ORDER BY [Nome Caixa]"
             Dim cm As New SqlClient.SqlCommand(sql, cn)
             cn.Open()
@@ -288,6 +289,9 @@ Public Class FRM_Visualiza_Mesa_Geral
         Catch ex As Exception
             MsgBox(ex.Message)
 
+        Finally
+            If cn IsNot Nothing Then cn.Dispose()
+
         End Try
     End Function
 
@@ -324,13 +328,13 @@ Public Class FRM_Visualiza_Mesa_Geral
                     While drABERTO_EntregaPC.Read()
                         drM = dtM.NewRow()
 
-                        If Not IsDBNull(dr("Pedido")) Then drM("Pedido") = dr("Pedido")
-                        If Not IsDBNull(dr("Telefone")) Then drM("Telefone") = dr("Telefone")
-                        If Not IsDBNull(dr("Nome Cliente")) Then drM("Nome Cliente") = dr("Nome Cliente")
-                        If Not IsDBNull(dr("Endereço")) Then drM("Endereço") = dr("Endereço")
-                        If Not IsDBNull(dr("Operador")) Then drM("Operador") = dr("Operador")
-                        If Not IsDBNull(dr("Entregador")) Then drM("Entregador") = dr("Entregador")
-                        If Not IsDBNull(dr("Status")) Then drM("Status") = dr("Status")
+                        If Not IsDBNull(drABERTO_EntregaPC("Pedido")) Then drM("Pedido") = drABERTO_EntregaPC("Pedido")
+                        If Not IsDBNull(drABERTO_EntregaPC("Telefone")) Then drM("Telefone") = drABERTO_EntregaPC("Telefone")
+                        If Not IsDBNull(drABERTO_EntregaPC("Nome Cliente")) Then drM("Nome Cliente") = drABERTO_EntregaPC("Nome Cliente")
+                        If Not IsDBNull(drABERTO_EntregaPC("Endereço")) Then drM("Endereço") = drABERTO_EntregaPC("Endereço")
+                        If Not IsDBNull(drABERTO_EntregaPC("Operador Venda")) Then drM("Operador") = drABERTO_EntregaPC("Operador Venda")
+                        If Not IsDBNull(drABERTO_EntregaPC("Entregador")) Then drM("Entregador") = drABERTO_EntregaPC("Entregador")
+                        If Not IsDBNull(drABERTO_EntregaPC("Status")) Then drM("Status") = drABERTO_EntregaPC("Status")
 
                         dtM.Rows.Add(drM)
                         TemRow = True
