@@ -87,15 +87,16 @@ Public Class FRM_Visualiza_Pendencia_Ponto_FidelidadeWeb
 
             PreparaDataset()
 
-            Dim dbc As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
+            Dim Registro As Boolean = False
+
+            Using dbc As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
             Dim dbcmd As SqlClient.SqlCommand
             Dim sdrLeftData As SqlClient.SqlDataReader
-
-            Dim Registro As Boolean = False
 
             dbcmd = New SqlClient.SqlCommand("Execute CaixasemUso_Select ", dbc)
             dbc.Open()
             sdrLeftData = dbcmd.ExecuteReader()
+            Using sdrLeftData
 
             Dim strLinkedServidorCaixa As String
 
@@ -122,7 +123,7 @@ Public Class FRM_Visualiza_Pendencia_Ponto_FidelidadeWeb
 
                     End If
 
-                    Dim dbcCaixa As New SqlClient.SqlConnection("data source=" & strLinkedServidorCaixa & ";DataBase=" & ClassesMisterChefNet.Configuracoes.Config.BancoDados & ";UID=" & ClassesMisterChefNet.Configuracoes.Config.UsuarioDadosLocal & "; pwd=" & ClassesMisterChefNet.Configuracoes.Config.SenhaDadosLocal & ";Pooling = false;")
+                    Using dbcCaixa As New SqlClient.SqlConnection("data source=" & strLinkedServidorCaixa & ";DataBase=" & ClassesMisterChefNet.Configuracoes.Config.BancoDados & ";UID=" & ClassesMisterChefNet.Configuracoes.Config.UsuarioDadosLocal & "; pwd=" & ClassesMisterChefNet.Configuracoes.Config.SenhaDadosLocal & ";Pooling = false;")
                     Dim dbcmdCaixa As SqlClient.SqlCommand
                     Dim dtrLeftData As SqlClient.SqlDataReader
 
@@ -151,10 +152,13 @@ Public Class FRM_Visualiza_Pendencia_Ponto_FidelidadeWeb
                     End While
 
                     dbcCaixa.Close()
+                    End Using
 
                 End If
 
             End While
+            End Using
+            End Using
 
             ' The grid is bound only when at least one till returned a row. With no pending
             ' records it stays empty, yet True is still returned and the form stays open.
