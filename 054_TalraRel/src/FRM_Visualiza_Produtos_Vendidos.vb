@@ -62,6 +62,7 @@ Public Class FRM_Visualiza_Produtos_Vendidos
 #Region "Exibe produto"
     Private Function ExibeProduto() As Boolean
         ExibeProduto = False
+        Dim cn_dar As SqlClient.SqlConnection = Nothing
 
         Try
             cboTodos.Enabled = False
@@ -70,7 +71,7 @@ Public Class FRM_Visualiza_Produtos_Vendidos
             Application.DoEvents()
 
             Dim sql As String = "Execute CaixasemUso_Select"
-            Dim cn_dar As New SqlClient.SqlConnection(Config.ConexaoDados)
+            cn_dar = New SqlClient.SqlConnection(Config.ConexaoDados)
             Dim cmds As New SqlClient.SqlCommand(sql, cn_dar)
             cn_dar.Open()
             Dim rd_caixa As SqlClient.SqlDataReader = cmds.ExecuteReader
@@ -122,16 +123,19 @@ Public Class FRM_Visualiza_Produtos_Vendidos
                                 cn_caixa.Close()
                             Catch ex As Exception
 
+                            Finally
+                                cn_caixa.Close()
                             End Try
                         End If
 
                     End If
                 End While
 
+                Dim cn_caixa_total As SqlClient.SqlConnection = Nothing
                 Try
 
                     If cboTodos.SelectedIndex = 0 Then
-                        Dim cn_caixa_total As New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
+                        cn_caixa_total = New SqlClient.SqlConnection(Config.ConexaoDadosLocal)
                         Dim cmdsql_caixa_total As New SqlClient.SqlCommand("INSERT INTO [Visualiza Produtos Vendidos] ([Código Produto],[Nome Produto],[Garçom],[Grupo],[Subgrupo],[Promotor],[Créditos],[Quantidade]) " & _
                                                                  "SELECT M.[Código Produto],M.[Nome Produto],M.[Garçom],E.[Grupo],E.[Subgrupo],M.[Promotor],M.[Créditos],Sum(M.[Quantidade]) as [Quantidade] " & _
                                                                  "FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & _
@@ -145,7 +149,9 @@ Public Class FRM_Visualiza_Produtos_Vendidos
                     End If
 
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
+                Finally
+                    If cn_caixa_total IsNot Nothing Then cn_caixa_total.Close()
                 End Try
 
                 Dim ds_visualiza As New DataSet
@@ -169,6 +175,7 @@ Public Class FRM_Visualiza_Produtos_Vendidos
             lblAguarde.Visible = False
             Me.Cursor = Cursors.Default
             cboTodos.Enabled = True
+            If cn_dar IsNot Nothing Then cn_dar.Dispose()
         End Try
 
     End Function
