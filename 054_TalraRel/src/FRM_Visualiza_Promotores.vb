@@ -105,9 +105,10 @@ Public Class FRM_Visualiza_Promotores
                         Try
                             ConexLocal.Open()
                             drLocal = cmdLocal.ExecuteReader
-                            ConexLocal.Close()
                         Catch ex As Exception
 
+                        Finally
+                            ConexLocal.Close()
                         End Try
                     End If
                 End If
@@ -148,6 +149,8 @@ Public Class FRM_Visualiza_Promotores
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
+            If dr IsNot Nothing Then dr.Close()
+            If Conex IsNot Nothing Then Conex.Close()
             lblAguarde.Visible = False
             Me.Cursor = Cursors.Default
         End Try
