@@ -105,13 +105,13 @@ Public Class FRM_Visualiza_Resumo
     Private Function ExibeResumo() As Boolean
 
         Dim resultado As Boolean = False
+        Dim Dr As SqlClient.SqlDataReader = Nothing
+        Dim Conn As SqlClient.SqlConnection = Nothing
         Try
             Dim comando As SqlClient.SqlCommand
             Dim Dr1 As SqlClient.SqlDataReader
             Dim Sql As String
             Dim NomeServidor As String
-            Dim Dr As SqlClient.SqlDataReader
-            Dim Conn As SqlClient.SqlConnection
             Dim MyDataSet As DataSet
 
             lblAguarde.Visible = True
@@ -192,10 +192,10 @@ Public Class FRM_Visualiza_Resumo
                         comandoOrigem &= "   @Computador, " & vbCrLf
                         comandoOrigem &= "   Replace(P.Setor,'Ã','A') 'Setor', " & vbCrLf
                         comandoOrigem &= "   SUM(P.[Quantidade] * P.[Preço]) 'Faturamento', " & vbCrLf
-                        comandoOrigem &= "   Isnull((SELECT SUM(R.[Quantidade]) 'Pessoas' FROM [" & Replace(Dr.Item(0).ToString, "]", "]]") & "].[" & Configuracoes.Config.BancoDadosLocal & "].dbo.[Produto Local] R " & _
+                        comandoOrigem &= "   Isnull((SELECT SUM(R.[Quantidade]) 'Pessoas' FROM [" & Replace(NomeServidor, "]", "]]") & "].[" & Configuracoes.Config.BancoDadosLocal & "].dbo.[Produto Local] R " & _
                                             "INNER JOIN [" & Configuracoes.Config.ServidorDados & "].[" & Configuracoes.Config.BancoDados & "].dbo.[Estoque] E " & _
                                             "ON R.[Código Produto]=E.[Código Produto] And R.[Loja]=E.[Loja] " & _
-                                            "WHERE E.[Contabilizar_Ticket_medio]=1 AND R.[Composição] = 0 And R.[Nº Caixa]=P.[Nº Caixa] And R.[Setor]=P.[Setor]),0) 'Pessoas' " & vbCrLf
+                                            "WHERE E.[Contabilizar_Ticket_medio]=1 AND R.[Composição] = 0 And R.[Nº Caixa]=P.[Nº Caixa] And R.[Setor]=P.[Setor] And R.[Gravar em Moviment]=P.[Gravar em Moviment]),0) 'Pessoas' " & vbCrLf
                         comandoOrigem &= "FROM " & vbCrLf
                         comandoOrigem &= "   [" & Replace(NomeServidor, "]", "]]") & "].[" & Configuracoes.Config.BancoDadosLocal & "].dbo.[Produto Local] P " & vbCrLf
                         comandoOrigem &= "WHERE " & vbCrLf
@@ -220,6 +220,8 @@ Public Class FRM_Visualiza_Resumo
                         ConnOrigem.Close()
                     Catch ex As Exception
 
+                    Finally
+                        ConnOrigem.Close()
                     End Try
 
                 End If
@@ -297,6 +299,8 @@ Public Class FRM_Visualiza_Resumo
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
+            If Dr IsNot Nothing Then Dr.Close()
+            If Conn IsNot Nothing Then Conn.Dispose()
             lblAguarde.Visible = False
             Me.Cursor = Cursors.Default
         End Try
