@@ -70,8 +70,7 @@ Public Class FrmRelatoriosPersonalizadosEstoque
             Next
             ' Drops the trailing comma. For example, fields Codigo and Nome give
             ' "[Codigo],[Nome],", which becomes "[Codigo],[Nome]". With no row selected, strSelect
-            ' stays Nothing, so .Length throws and the empty Catch leaves the result grid with no
-            ' columns.
+            ' stays Nothing, so .Length throws and the Catch shows the error message to the user.
             strSelect = Mid(strSelect, 1, strSelect.Length - 1)
 
             FuncoesDados.CarregaGridTotalLocal(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, Me.GridControl2, "Select " & strSelect & " From Estoque ", ClassesMisterChefNet.Configuracoes.Config.TemWEB)
@@ -82,7 +81,7 @@ Public Class FrmRelatoriosPersonalizadosEstoque
             End If
 
         Catch ex As Exception
-
+            MsgBox("Erro: " & ex.Message)
         End Try
 
     End Sub
@@ -228,7 +227,7 @@ Public Class FrmRelatoriosPersonalizadosEstoque
             ' Figura has to be set before CreateDocument, because the header handler reads its
             ' Width and Height. If PictureBox1 had no image, that read would throw.
             Figura = CType(PictureBox1.Image, Bitmap)
-            printableComponentLink1.PageHeaderFooter = gr
+            printableComponentLink1.PageHeaderFooter = gfhf
             ' Margins are in hundredths of an inch. The top and bottom margins make room for the
             ' marginal header and footer that the handlers draw.
             printableComponentLink1.Margins.Bottom = 70
