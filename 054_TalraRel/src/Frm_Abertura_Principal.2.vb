@@ -320,6 +320,7 @@ Or Licenca_Terminal_Lancamento Or Configuracoes.Config.Licenca_PedidoOrcamento T
             If Not finaliza() Then
                 e.Cancel = True
             Else
+                RemoveHandler Me.Closing, AddressOf FRM_Abertura_Principal_Closing
                 Application.Exit()
             End If
         Catch ex As Exception
@@ -392,6 +393,7 @@ Or Licenca_Terminal_Lancamento Or Configuracoes.Config.Licenca_PedidoOrcamento T
         Dim ret As Boolean = False
         Dim old_usuario As String
         Dim old_senha As String
+        Dim WEB As String = Nothing
         Try
 
             If Password Then
@@ -418,7 +420,7 @@ Or Licenca_Terminal_Lancamento Or Configuracoes.Config.Licenca_PedidoOrcamento T
             ' TemWEB is saved here and forced off while the sales or gate screen runs. Afterwards
             ' both TemWEB and TemOriginalWEB take the saved value, so the sales flow never sees
             ' the web flag on.
-            Dim WEB As String = Configuracoes.Config.TemWEB
+            WEB = Configuracoes.Config.TemWEB
             Configuracoes.Config.TemWEB = False
             If Not Licenca_Portaria Then
                 FuncoesDados.TelaSeletorVenda(False, Me, False, Nothing)
@@ -449,6 +451,17 @@ Or Licenca_Terminal_Lancamento Or Configuracoes.Config.Licenca_PedidoOrcamento T
             Me.Show()
             Timer1.Enabled = True
         Catch ex As Exception
+            MsgBox(ex.Message)
+            If WEB IsNot Nothing Then
+                Configuracoes.Config.TemWEB = WEB
+                Configuracoes.Config.TemOriginalWEB = WEB
+                If Password Then
+                    Configuracoes.Config.ConfigUsuarioNome = old_senha
+                    Configuracoes.Config.ConfigUsuarioCodigo = old_usuario
+                    Me.Show()
+                    Timer1.Enabled = True
+                End If
+            End If
         End Try
         Return ret
     End Function
