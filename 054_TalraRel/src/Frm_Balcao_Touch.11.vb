@@ -464,6 +464,7 @@ Partial Public Class Frm_Balcao_Touch
             frm.frmVenda = Me
             frm.lstProduto = Me.lstProduto
             frm.ShowDialog()
+            frm.Dispose()
 
             ' After the dialog closes, the list is reloaded for the table.
             ProdutoCarregaNumero(lstProduto, txtMesa.Text, False, True)
