@@ -313,6 +313,10 @@ Partial Public Class Frm_Balcao_Touch
                 If Not ProdutoEspecial Then
                     Exit Do
                 Else
+                    If VendeComboCheck Then
+                        MsgBox("Combinação de produto especial inválida !", vbExclamation, Config.paf_nome)
+                        Exit Function
+                    End If
                     VendeComboCheck = True
                     ' A special product needs an earlier item to combine with.
                     If lstProduto.Items.Count = 0 Then
@@ -996,6 +1000,11 @@ PulaECF:
                                     If ValorDesconto = PrecoVenda Then
                                         ValorDesconto = ValorDesconto - 0.01
                                     End If
+                                    If Not EstoqueOnlinePedido Or Not Config.Config_Vendas_Baixar_Estoque_OnLine Then
+                                        EstoqueOnlinePedido = False
+                                    ElseIf Not ComCLS.VerificaBaixaEstoque(Config.ConexaoDados, True, CStr(ProdutoSemCondicaoHappyHourCalcula.CodProdutoHappyHour), Qtde, Config.TerminalNumero, String.Empty, ConfigLoja, False, False, Config.ConfigDataCaixa, True, False, False, False, False, True) Then
+                                        Return False
+                                    End If
                                     Dim SqlCnt As String
                                     'Cria a instrução de SELECT
                                     SqlCnt = "SELECT isnull(MAX([contador inteiros]),0)+1 AS proximo FROM [Movimentação] WHERE [Mesa]=" & crtNumero(txtMesa.Text)
@@ -1009,14 +1018,10 @@ PulaECF:
 
                                     Dim VlrDesconto As Decimal = PrecoVenda - ValorDesconto
                                     descontoAcumulado += ValorDesconto
-                                    ComCLS.VendeProdutoMovimento(Config.ConexaoDados, False, txtMesa.Text, PbAtendenteCodigo.Text, ProdutoSemCondicaoHappyHourCalcula.CodProdutoHappyHour, Qtde, PrecoVenda.ToString, txtEntregarMesa.Text, FRM_ECF, _
+                                    If Not ComCLS.VendeProdutoMovimento(Config.ConexaoDados, False, txtMesa.Text, PbAtendenteCodigo.Text, ProdutoSemCondicaoHappyHourCalcula.CodProdutoHappyHour, Qtde, PrecoVenda.ToString, txtEntregarMesa.Text, FRM_ECF, _
                                         lblObservacao.Text, Config.ConfigPeriodo, "", "", "", "", Vendedor, Config.TerminalNumero, _
                                         EstoquePeso, ItemContador, "", EstoqueOriginal, "", VendaRegimeEspecial, strNumeroECF, arzCodigoCliente, "", "", _
-                                        ValorDesconto.ToString, False, "", PreparoChapa, "", ConfigLoja, False, arzLojaCliente, ComCLS.UsandoECF, False, Config.Config_Data_Movimento_ECF, True, Config.Config_Cartao_Happy_Hour, Config.Config_Vendas_Cobrar_Servico, ItemEspecialTroca, codigoAdicional, False, ClienteEcfNfe.CPF, ClienteEcfNfe.Nome, GuidAdicional, "0", 0, txtMesa.Text, ProdutoSemCondicaoHappyHourCalcula.CodProdutoPai.ToString(), GuidVendaGravar.ToString, 0D, 0D, 0, False, False, False, Nothing)
-
-                                    If Not EstoqueOnlinePedido Or Not Config.Config_Vendas_Baixar_Estoque_OnLine Then
-                                        EstoqueOnlinePedido = False
-                                    ElseIf Not ComCLS.VerificaBaixaEstoque(Config.ConexaoDados, True, CStr(ProdutoSemCondicaoHappyHourCalcula.CodProdutoHappyHour), Qtde, Config.TerminalNumero, String.Empty, ConfigLoja, False, False, Config.ConfigDataCaixa, True, False, False, False, False, True) Then
+                                        ValorDesconto.ToString, False, "", PreparoChapa, "", ConfigLoja, False, arzLojaCliente, ComCLS.UsandoECF, False, Config.Config_Data_Movimento_ECF, True, Config.Config_Cartao_Happy_Hour, Config.Config_Vendas_Cobrar_Servico, ItemEspecialTroca, codigoAdicional, False, ClienteEcfNfe.CPF, ClienteEcfNfe.Nome, GuidAdicional, "0", 0, txtMesa.Text, ProdutoSemCondicaoHappyHourCalcula.CodProdutoPai.ToString(), GuidVendaGravar.ToString, 0D, 0D, 0, False, False, False, Nothing) Then
                                         Return False
                                     End If
 
