@@ -23,7 +23,7 @@ Partial Public Class Frm_Balcao_Touch
 
         Try
 
-            Controle.Items(arzLinhaTrocaProduto).Text = Produto.ToUpper
+            Controle.Items(Row).Text = Produto.ToUpper
             Controle.Items.Item(Row).SubItems("Col_Qtde").Text = ClassesDraveDex.ClasseFuncoesGerais.FormataQTDE(Qtde)
             ' Line total is Qtde times Preco before formatting, so Qtde "2" and Preco "3.5" give
             ' 7. Both strings are parsed with the current culture, and text that is not a number
