@@ -47,13 +47,13 @@ Partial Public Class Frm_Balcao_Touch
                                                       " AND [Código Produto] = " & crtNumero(lstProduto.Items(Inteiro).SubItems("ColCodigo").Text) &
                                                       " AND [Contador Inteiros] = " & crtNumero(lstProduto.Items(Inteiro).SubItems("Col_Item").Text), False)
 
+                                ' An empty result counts as no discount. The value is kept across
+                                ' items and is only replaced when the supporter check runs again.
+                                strSocioTorcedor = IIf(ComCLS.Retorno2.Length = 0, "0", ComCLS.Retorno2)
                             Catch ex As Exception
+                                strSocioTorcedor = "0"
                                 FuncoesDados.MontaMsgBox("Erro ao recuperar desconto do sócio torcedor: " & ex.Message, 0, Config.NomeApp)
                             End Try
-
-                            ' An empty result counts as no discount. The value is kept across
-                            ' items and is only replaced when the supporter check runs again.
-                            strSocioTorcedor = IIf(ComCLS.Retorno2.Length = 0, "0", ComCLS.Retorno2)
                         End If
 
                         ' --------------------------------------------------------------------------------
