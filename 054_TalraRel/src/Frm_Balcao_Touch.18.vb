@@ -353,7 +353,7 @@ Partial Public Class Frm_Balcao_Touch
                     ' product. For example, Txt = 12 matches row 13 when its Código Adicional
                     ' equals the product code of row 12. A match forces the add-on cascade below.
                     Dim pegacmp As String = String.Format("SELECT [Código Produto] FROM MOVIMENTAÇÃO WHERE [Código Adicional] IN (SELECT [Código Produto] FROM MOVIMENTAÇÃO WHERE [Contador Inteiros] = {0} AND [Mesa] = {2}) AND [Contador Inteiros] = {1} AND [Mesa] = {2}", crtNumero(Txt), CDbl(Txt) + 1, crtNumero(txtMesa.Text))
-                    Dim dttq As DataTable = FuncoesDados.ComCLS.GetDataTable(ConexaoDados, pegacmp, True)
+                    Dim dttq As DataTable = FuncoesDados.ComCLS.GetDataTable(StrConn, pegacmp, True)
                     If dttq.Rows.Count > 0 Then
                         codbarraslocal = 1
                     End If
@@ -536,14 +536,15 @@ Partial Public Class Frm_Balcao_Touch
                         Dim opa2 As Boolean = False
                         ' From the row of this counter, add-on rows not yet excluded go through
                         ' ItemRemove until the first add-on has been handled and another main
-                        ' product is reached (opa2). Complement rows are erased from the list all
-                        ' the way to the end, and each one lowers lblItens.
+                        ' product is reached (opa2). Complement rows are erased from the list up
+                        ' to that point, and each one lowers lblItens.
                         For i2 As Integer = 0 To lstProduto.Items.Count - 1
                             If Txt = FuncoesDados.GetLstTexto(lstProduto, i2, 3) Then
                                 For i3 As Integer = i2 To lstProduto.Items.Count - 1
                                     If Not (FuncoesDados.GetLstImage(lstProduto, i3) = -1) And (Not (YesUmComplemento(i3))) Then
                                         If opa = True Then
                                             opa2 = True
+                                            Exit For
                                         End If
                                     Else
                                         If YesUmComplemento(i3) Then
@@ -578,7 +579,7 @@ Partial Public Class Frm_Balcao_Touch
 
                     ' The last-item flag is set only after the final part, so a split portion
                     ' counts as one cancellation.
-                    If ItemUltimo = True And Cont1 = (rst.Rows.Count - 1) Then arzCancelouUltimo = True
+                    If ItemUltimo = True And Cont1 = (tot_rst - 1) Then arzCancelouUltimo = True
                     ' The item counter is only lowered while it is nonzero.
                     If FuncoesDados.C_dblCampo(lblItens.Text) <> 0 Then lblItens.Text = FuncoesDados.C_dblCampo(lblItens.Text) - 1
                     ' An emptied list clears the form, and on the counter screen also cancels the
