@@ -26,10 +26,10 @@ Partial Public Class Frm_Balcao_Touch
     ''' </summary>
     Private Function CancelaNoEcf(ByVal iCount As Integer, ByVal arzCount As Integer, ByVal incluirPedidosCancelados As Boolean) As Boolean
 
-        ComCLS.TextoCaixaECF = ""
         ' InStr gives the position or 0, and any non-zero position counts as True. Every FrmVenda
         ' containing "Balcão" takes this branch.
         If InStr(ComCLS.FrmVenda, "Balcão") Then
+            ComCLS.TextoCaixaECF = ""
 
             ' Separator rows here start with "----". YesUmSeparador looks for "---" anywhere, so
             ' the two tests can disagree on a row holding three dashes.
@@ -93,6 +93,7 @@ Partial Public Class Frm_Balcao_Touch
                     End If
 
                 End If
+                ComCLS.TextoCaixaECF = ""
             End If
         End If
 
@@ -494,9 +495,10 @@ Partial Public Class Frm_Balcao_Touch
                     Result = True
                     Exit Function
                 End If
-                ' Unlike the label path, Replace here removes every occurrence of the trimmed
-                ' condiment from the stored observation.
-                If ProdutoCondimentoUpdate(mEsa, wLancamentoCodigo, Replace(ComCLS.Retorno1, Trim(itemCondimento), ""), wProdutoCodigo, False) = True Then
+                ' As in the label path, Replace here removes only the first occurrence of the
+                ' condiment from the stored observation. Its entries are joined by one space and
+                ' the last one has none after it, so a space is added before the search.
+                If ProdutoCondimentoUpdate(mEsa, wLancamentoCodigo, Replace(ComCLS.Retorno1 & Space(1), itemCondimento, "", 1, 1), wProdutoCodigo, False) = True Then
                     Result = True
 
                 Else
