@@ -33,7 +33,7 @@ Partial Public Class Frm_Balcao_Touch
                 ' Covers mode: the average is the sales of non-composition items on this register
                 ' divided by the covers recorded for this register. When no cover rows exist the
                 ' divisor is NULL and ISNULL gives 0.
-                qdr = "SELECT ISNULL((SELECT SUM([Número Pessoas]) FROM [Caixa Local]), 0) 'Pessoas', "
+                qdr = "SELECT ISNULL((SELECT SUM([Número Pessoas]) FROM [Caixa Local] Where [Nº Caixa] = " & Util.Numero.banco(ClassesMisterChefNet.Configuracoes.Config.CaixaNumero) & "), 0) 'Pessoas', "
                 qdr = qdr & "ISNULL(SUM(R.Quantidade * R.[Preço]) / (SELECT SUM([Número Pessoas]) FROM [Caixa Local] Where [Nº Caixa] = " & Util.Numero.banco(ClassesMisterChefNet.Configuracoes.Config.CaixaNumero) & "), 0) 'Valor TM' "
                 qdr = qdr & "FROM [Produto Local] R "
                 qdr = qdr & "WHERE R.[Composição] = 0 And"
@@ -67,6 +67,7 @@ Partial Public Class Frm_Balcao_Touch
             If False = FuncoesDados.ComCLS.CampoOptional(ClassesMisterChefNet.Configuracoes.Config.ConexaoDadosLocal, qdr, False, True, "Pessoas", "Valor TM") Then
                 btnNPessoas.Text = "Numero Prato " & vbCrLf & "ERRO:.."
                 btnTicketMedio.Text = "Ticket Medio" & vbCrLf & "ERRO:.."
+                Exit Sub
             End If
 
             ' Retorno1 and Retorno2 hold the "Pessoas" and "Valor TM" columns, in the order they
@@ -354,10 +355,10 @@ Partial Public Class Frm_Balcao_Touch
                         Me.lblDesconto.Text = "Desconto:"
 
                         txtDesconto.Text = FuncoesDados.FormataPreco(CStr(0))
-                        ' Total = subtotal − subtotal2 (0 when empty) + service − discount, with
-                        ' the label texts converted implicitly. Example: 100.00 − 0 + 10.00 − 0 =
+                        ' Total = subtotal2 when positive, else subtotal, + service − discount.
+                        ' Example: 100.00 + 10.00 − 0 =
                         ' 110.00.
-                        txtTotal.Text = FuncoesDados.FormataPreco(txtSubtotal.Text - IIf(Me.txtSubtotal2.Text.Length > 0, Me.txtSubtotal2.Text, "0") + txtServico.Text - txtDesconto.Text)
+                        txtTotal.Text = FuncoesDados.FormataPreco(IIf(FuncoesDados.C_dblCampo(txtSubtotal2.Text) > 0, FuncoesDados.C_decCampo(txtSubtotal2.Text), FuncoesDados.C_decCampo(txtSubtotal.Text)) + FuncoesDados.C_decCampo(txtServico.Text) - FuncoesDados.C_decCampo(txtDesconto.Text))
                         For i = 0 To lstProduto.Items.Count - 1
                             ' Rows starting with "---" or ">" are skipped. Every other row gets
                             ' the flag.
