@@ -196,7 +196,7 @@ Partial Public Class Frm_Balcao_Touch
                 Case 105 'Tela liberar cartao catraca
                     If FuncoesDados.TelaLiberarCartaoCatraca() Then
                         ' The table number typed on the keypad is read from VariavelInputPadrao.
-                        FuncoesDados.TelaTecladoInputPadrao("Liberar Cartão Catraca", "Mesa", False)
+                        If Not FuncoesDados.TelaTecladoInputPadrao("Liberar Cartão Catraca", "Mesa", False) Then Exit Sub
                         FuncoesDados.ComCLS.GeraArquivoXmlIntegracaoCatracaAcesso(FuncoesDados.VariavelInputPadrao, False, Nothing, True)
                         MessageBox.Show(Me, "Cartão Liberado na catraca.", Config.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
