@@ -81,6 +81,7 @@ Partial Public Class Frm_Balcao_Touch
 
                     GavetaDinheito(False)
                     ControleGaveta()
+                    lRetorno = True
                 Else
                     Exit Try
                 End If
@@ -254,10 +255,11 @@ Partial Public Class Frm_Balcao_Touch
                     End Select
                 End If
             End If
+        Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
+        Finally
             ' Runs whether or not the receipt was deleted.
             FrmTM()
-        Catch ex As Exception
-
         End Try
     End Sub
 
@@ -349,7 +351,7 @@ Partial Public Class Frm_Balcao_Touch
 
                 lblQtde.Text = QuantidadeProd
             End If
-            lRetorno = False
+            lRetorno = True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -360,9 +362,10 @@ Partial Public Class Frm_Balcao_Touch
     Private Sub AnalisaMais()
         Try
 
-            Dim calculadora As New Frm_Calculadora
+            Using calculadora As New Frm_Calculadora
 
-            calculadora.ShowDialog()
+                calculadora.ShowDialog()
+            End Using
 
         Catch ex As Exception
         End Try
