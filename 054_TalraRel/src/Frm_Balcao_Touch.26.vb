@@ -190,9 +190,12 @@ Partial Public Class Frm_Balcao_Touch
             ' is set back to True only after DoEvents has handled those queued clicks.
             If blnVendeItemTouch Then
                 blnVendeItemTouch = False
-                VendeItemTouch(sender, lstProduto, 1, False, True)
-                Application.DoEvents()
-                blnVendeItemTouch = True
+                Try
+                    VendeItemTouch(sender, lstProduto, 1, False, True)
+                    Application.DoEvents()
+                Finally
+                    blnVendeItemTouch = True
+                End Try
             End If
 
         Catch ex As Exception
@@ -344,6 +347,7 @@ Partial Public Class Frm_Balcao_Touch
         Try
             Dim mFormTef = New FRM_TEF_Cancelamento
             mFormTef.ShowDialog()
+            mFormTef.Dispose()
             ' An empty COO means the dialog gave no receipt to cancel, so the method leaves before
             ' the form is locked.
             If Cancela_Cupom_COO = "" Then Exit Sub
@@ -498,6 +502,8 @@ RefazDDI:
     ''' </summary>
     Public Function VerificaTEFCancelamento(TipoTEF As String) As Boolean
         Dim mvar As Boolean = False
+        ' Cleared first so the caller only shows a refusal message from this run.
+        UsarTEF.Resposta_Negativa_TEF = Nullo
 
         Try
             FrmEvento()
