@@ -291,8 +291,9 @@ Partial Public Class Frm_Balcao_Touch
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
-            ' Runs on every path, including after a swallowed exception, so focus goes back to the
+            ' Runs on every path, including after a reported exception, so focus goes back to the
             ' form for the next scan.
             Me.Focus()
         End Try
