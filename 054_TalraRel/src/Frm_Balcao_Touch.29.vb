@@ -23,6 +23,7 @@ Partial Public Class Frm_Balcao_Touch
         Dim cCCFinal As String
         Dim DescontoPaga As String
         Dim CancelaItemNegativo As Boolean
+        Dim RepiquePedido, PerguntoPedido As Boolean
         Dim ValorCreditoDesconto As Decimal
 
         Try
@@ -84,6 +85,8 @@ Partial Public Class Frm_Balcao_Touch
             isBalcao = FuncoesDados.ComCLS.Retorno2
             FuncoesDados.ComCLS.EntregaREPIQUE = FuncoesDados.CBool2(FuncoesDados.ComCLS.Retorno4)
             FuncoesDados.ComCLS.EntregaPERGUNTO = FuncoesDados.CBool2(FuncoesDados.ComCLS.Retorno5)
+            RepiquePedido = FuncoesDados.ComCLS.EntregaREPIQUE
+            PerguntoPedido = FuncoesDados.ComCLS.EntregaPERGUNTO
             ' Terminal 3 gives Mesa "-3". The order is worked under this per-terminal number for
             ' printing, the NFD product query and the fiscal records below.
             Mesa = -FuncoesDados.C_dblCampo(Config.TerminalNumero)
@@ -138,9 +141,9 @@ Partial Public Class Frm_Balcao_Touch
             FuncoesDados.ComCLS.EntregaTrocoDINHEIRO = 0
             FuncoesDados.ComCLS.EntregaTrocoTICKET = 0
 
-            ' This replaces the flags loaded from the order just above.
-            FuncoesDados.ComCLS.EntregaREPIQUE = False
-            FuncoesDados.ComCLS.EntregaPERGUNTO = False
+            ' This restores the flags loaded from the order just above.
+            FuncoesDados.ComCLS.EntregaREPIQUE = RepiquePedido
+            FuncoesDados.ComCLS.EntregaPERGUNTO = PerguntoPedido
 
             If Not FuncoesDados.RetornaConsulta(Ds, Config.ConexaoDados, "SELECT * FROM [Entrega Pagamento] WHERE [Nº Pedido] = " & Converters.C_numCampo(txtPedido.Text) & " ORDER BY [Ordenador]") Then Return False
             For i = 0 To Ds.Tables(0).Rows.Count - 1
