@@ -127,7 +127,7 @@ Partial Public Class Frm_Balcao_Touch
             ProdutoCondimentoUpdate(txtMesa.Text, itemitem, lblObservacao.Text, itemcodigo, True)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         Finally
             btnObservacaoDigitada.Enabled = True
         End Try
@@ -205,6 +205,7 @@ Partial Public Class Frm_Balcao_Touch
             If ValidaEmDigitacao() = False Then Return False
 
             If TelaCaixaRemove() = False Then Return False
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
