@@ -116,7 +116,7 @@ Partial Public Class Frm_Balcao_Touch
         lblTotal.Location = New Point(6, 64)
         txtTotal.Height = 24
         txtTotal.Font = New Font("Arial", 18, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
-        txtTotal.Location = New Point(21, 64)
+        txtTotal.Location = New Point(201, 64)
 
 
         ' Shared sizes for every grid. LarguraBotao plus a 3-px gap gives the 74-px column pitch
@@ -412,8 +412,8 @@ Partial Public Class Frm_Balcao_Touch
         Dim ColunaNumeros3 As Integer = 224
 
         btnNumero7.Location = New Point(ColunaNumeros1, LinhaNumeros1)
-        btnNumero9.Location = New Point(ColunaNumeros2, LinhaNumeros1)
-        btnNumero8.Location = New Point(ColunaNumeros3, LinhaNumeros1)
+        btnNumero9.Location = New Point(ColunaNumeros3, LinhaNumeros1)
+        btnNumero8.Location = New Point(ColunaNumeros2, LinhaNumeros1)
         btnNumero4.Location = New Point(ColunaNumeros1, LinhaNumeros2)
         btnNumero5.Location = New Point(ColunaNumeros2, LinhaNumeros2)
         btnNumero6.Location = New Point(ColunaNumeros3, LinhaNumeros2)
