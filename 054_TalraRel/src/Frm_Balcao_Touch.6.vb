@@ -295,8 +295,9 @@ Partial Public Class Frm_Balcao_Touch
             Codigo = Config.ConfigUsuarioCodigo
             nome = Config.ConfigUsuarioNome
 
-            ' This repeats until a sector is accepted. If the operator answers No, or has no
-            ' sector in the profile while a sector is selected, the prompts start again.
+            ' This repeats until a sector is accepted. If the operator answers No, the prompts
+            ' start again. If the operator has no sector in the profile while a sector is
+            ' selected, the prompts start again only when the attendant prompt is shown.
             Do While sair = False
                 If Config.Config_Vendas_Pedir_Atendente = True And (ComCLS.FrmVenda.Contains("Balcão") = False) Then
                     FrmTeclado("VENDAS TOUCH SCREEN", "Senha", PbAtendenteCodigo, False, "")
@@ -334,12 +335,14 @@ Partial Public Class Frm_Balcao_Touch
                         If SetoresDeAcesso.Count > 0 Then
                             If MsgBox("Operador não possui este setor em seu perfil de acesso !" _
                            + vbNewLine + "  Deseja selecionar outro setor ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Config.paf_nome) = MsgBoxResult.Yes Then
-                                TelaSeletorVenda(True, Me, True, SetoresDeAcesso)
-                                TrocarUsuario()
-                                sair = True
+                                If TelaSeletorVenda(True, Me, True, SetoresDeAcesso) = True Then
+                                    TrocarUsuario()
+                                    sair = True
+                                End If
                             End If
                         Else
                             MsgBox("Operador não possui este setor em seu perfil de acesso !", MsgBoxStyle.Exclamation, Config.paf_nome)
+                            If Not (Config.Config_Vendas_Pedir_Atendente = True And ComCLS.FrmVenda.Contains("Balcão") = False) Then Exit Sub
                         End If
                     End If
                 Else
@@ -527,7 +530,7 @@ Partial Public Class Frm_Balcao_Touch
 
             BloqueiaMenuFiscal()
             If ComCLS.FrmVenda.Contains("Balcão") Or ComCLS.FrmVenda.Contains("Contingência") Then
-                Dim g As Guid = New System.Guid()
+                Dim g As Guid = System.Guid.NewGuid()
                 GuidVendaGravar = g
             End If
         Catch ex As Exception
