@@ -12,6 +12,8 @@ Partial Public Class Frm_Balcao_Touch
     Private Function CarregaObservação(Optional ByVal MaisVendidos As Boolean = False, Optional Subgrupos As String = "") As Boolean
 
         Dim RetornoObs As Boolean = False
+        Dim SqlConec As SqlConnection = Nothing
+        Dim Dr As SqlDataReader = Nothing
 
         Try
             If Config.Config_Balcao_Nao_Usar_Observacao_Touch = True Then
@@ -38,7 +40,7 @@ Repete:
                 ConexaoSqlTalvibex = Config.ConexaoDados
             End If
 
-            Dim SqlConec As New SqlConnection(ConexaoSqlTalvibex)
+            SqlConec = New SqlConnection(ConexaoSqlTalvibex)
 
             Dim SQLComando As SqlCommand
             Dim SQLTexto As String
@@ -63,7 +65,7 @@ Repete:
             Dim Contador2 As Long = 0
 
             SqlConec.Open()
-            Dim Dr As SqlDataReader = SQLComando.ExecuteReader
+            Dr = SQLComando.ExecuteReader
             While Dr.Read
                 ' Rows before the offset are skipped. With ObservaçãoIndex = 18, rows 19 to 36
                 ' fill buttons 1 to 18.
@@ -174,7 +176,8 @@ Repete:
             RetornoObs = True
 
         Finally
-
+            If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
+            If SqlConec IsNot Nothing Then SqlConec.Close()
         End Try
 End_Function:
         Return RetornoObs
