@@ -23,9 +23,11 @@ Partial Public Class Frm_Balcao_Touch
     ''' Fills the product buttons of the current page, starting after IndexProduto positions. It
     ''' uses Subgrupo, or the best sellers when Subgrupo is empty. It changes IndexProduto when it
     ''' has to step back to a page that has rows. Exceptions are not caught here; the Try has only
-    ''' an empty Finally, so they reach the caller.
+    ''' a Finally that closes the reader and connection, so they reach the caller.
     ''' </summary>
     Private Function CarregaProduto(ByVal Subgrupo As String) As Boolean
+        Dim MyConn As SqlConnection = Nothing
+        Dim MyRead As SqlDataReader = Nothing
         Try
             CarregaProduto = False
             Dim strConn As String
@@ -38,9 +40,7 @@ Partial Public Class Frm_Balcao_Touch
 
             'Limpa Toods Os Botões
             FrmEraseBotaoProduto()
-            Dim MyConn As SqlConnection
             Dim MyCmd As SqlCommand
-            Dim MyRead As SqlDataReader
             Dim strSql As String
             Dim Contador As Long
 
@@ -904,6 +904,8 @@ Partial Public Class Frm_Balcao_Touch
 
             If MyConn.State = ConnectionState.Open Then MyConn.Close()
         Finally
+            If MyRead IsNot Nothing AndAlso Not MyRead.IsClosed Then MyRead.Close()
+            If MyConn IsNot Nothing Then MyConn.Close()
         End Try
     End Function
 #End Region
