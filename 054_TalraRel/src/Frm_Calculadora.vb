@@ -134,7 +134,7 @@ Public Class Frm_Calculadora
             If TeclaAscII = Keys.Multiply Or (TeclaAscII = 13 And Ultima_Operacao = "x") Then
 
                 ' Se o Valor anterior e valor for foi limpado . Limpa a operacao
-                If txtInputDado.Text = "" And CDblMister(txtInputDado.Text) = 0 Then
+                If txtInputDado.Text = "" And CDblMister(txtTotal.Text) = 0 Then
                     Return False
                 End If
 
@@ -199,7 +199,7 @@ Public Class Frm_Calculadora
 
                 Ultima_Operacao = "-"
 
-                If CDblMister(txtTotal.Text) - CDblMister(txtTotal.Text) >= 0 Then
+                If CDblMister(txtTotal.Text) - CDblMister(txtInputDado.Text) >= 0 Then
                     txtTotal.Text = FormatNumber(CDblMister(txtTotal.Text) - CDblMister(txtInputDado.Text), 2, , , )
                     AdicionaLista(Me.ListaCalculadora, FormatNumber(txtInputDado.Text, 2, , , ), "-", 2)
                     Valor_Anterior = txtInputDado.Text
@@ -354,7 +354,8 @@ Public Class Frm_Calculadora
             End If
 
         Catch ex As Exception
-
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         End Try
     End Sub
 
