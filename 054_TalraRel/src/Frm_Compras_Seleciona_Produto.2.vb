@@ -338,6 +338,9 @@ Partial Public Class FRM_Compras_Seleciona_Produto
 
             ' A change in one code field clears the other one and keeps the text being typed. Only
             ' FrmErase clears both fields.
+            Dim FrmOpenAnterior As Boolean = FrmOpen
+            FrmOpen = True
+
             If EraseReferencia = True Then
 
                 FuncoesDados.EmBranco(txtCodigoReferencia)
@@ -349,6 +352,8 @@ Partial Public Class FRM_Compras_Seleciona_Produto
                 FuncoesDados.EmBranco(txtCodigoProduto)
 
             End If
+
+            FrmOpen = FrmOpenAnterior
 
             ' Focus returns to the reference field only on a full clear, not while the user is
             ' typing in one of the code fields.
