@@ -422,9 +422,10 @@ Partial Public Class FRM_Consulta_NFe
         Dim CodCliente As String
         Dim Entrada As String
         Dim Saida As String
-        ' A null field keeps the value read from the previous row, because the variables are
-        ' declared outside the loop.
+        ' The variables are cleared at the start of each row, so a null field is never taken
+        ' from the previous row.
         For Each DRAssin As DataRow In dtSqlAssin.Rows
+            Entrada = Nothing : Saida = Nothing : NumFicha = Nothing : CodCliente = Nothing
             If IsDBNull(DRAssin("Entrada")) = False Then Entrada = DRAssin("Entrada")
             If IsDBNull(DRAssin("Saida")) = False Then Saida = DRAssin("Saida")
             If IsDBNull(DRAssin("N Controle")) = False Then NumFicha = DRAssin("N Controle")
