@@ -99,7 +99,7 @@ Public Class Frm_Grafico_Geral
                 ' non-numeric text gives 0.
                 GraficoBarraVertical(String.Format("Execute GraficoFaturamentoMesAno {0},{1}", Fix(Val(cboAno.Text)), ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja), "Total", "Mes", cboGrafico.SelectedItem, "Total: ", "<label>", "Mês: <label> - <value>", "###,###,##0.00", 2, 0, 0, 1)
             Case "0005 - Faturamento por Lojas"
-                GraficoBarraHorizontal("Execute Grafico_Faturamento_Lojas_ano " & Fix(Val(cboAno.Text)), "Total", "Nome Loja", cboGrafico.SelectedItem, "Total: ", "<label>", "Ano: <label> - <value>", "###,###,##0.00", 2, 0, 0)
+                GraficoBarraHorizontal("Execute Grafico_Faturamento_Lojas_ano " & Fix(Val(cboAno.Text)), "Total", "Nome Loja", cboGrafico.SelectedItem, "Total: ", "<label>", "Loja: <label> - <value>", "###,###,##0.00", 2, 0, 0)
             Case "0006 - Vendas por Grupos"
                 GraficoPizza(String.Format("Execute Grafico_Vendas_Grupo {0},{1}", Formata_Texto_Dados(cboAno.Text), ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja), "Total", "Grupo", cboGrafico.SelectedItem, "Total: ", "<value>", "<label> <percent>", "###,###,##0", 0, 0, 0)
             Case "0007 - Contas a Pagar Plano 2"
@@ -110,6 +110,7 @@ Public Class Frm_Grafico_Geral
             Case "0008 - Venda de Produtos por Hora"
                 Dim f As New FRM_Periodo
                 f.ShowDialog()
+                f.Dispose()
                 ' An empty start date from the period dialog ends the filter without drawing.
                 If FuncaoPeriodoInicio = "" Then
                     Aguarde(False)
@@ -350,7 +351,7 @@ Public Class Frm_Grafico_Geral
     ''Barra Horizontal
     Public Sub GraficoBarraHorizontal(ByVal Consulta As String, ByVal Valor1 As String, ByVal Valor2 As String, ByVal Cabecalho As String, ByVal Rodape As String, ByVal FormatoDado As String, ByVal FormatoLegenda As String, ByVal MascaraDado As String, ByVal DecimaisTotal As Integer, ByVal IndiceTabela As Integer, ByVal IndiceCampo As Integer)
         ' Same layout as the vertical chart, but the footer with total and average is always
-        ' added. This method fills the series without first checking for an empty result.
+        ' added. On zero rows the message is shown and the chart keeps only its title.
         Try
 
             Grafico1.Clear()
@@ -404,7 +405,12 @@ Public Class Frm_Grafico_Geral
 
             Dim DS As New DataSet
             DS = ComCLS.RetornaDataSet(ConexaoFuncoesDados, Consulta, ClassesMisterChefNet.Configuracoes.Config.TemWEB, True)
-            series.FillFromDataTable(DS.Tables(0), campos)
+            If DS.Tables(0).Rows.Count > 0 Then
+                series.FillFromDataTable(DS.Tables(0), campos)
+            Else
+                MessageBox.Show(Me, "Nenhuma informação encontrada no período selecionado!", ClassesMisterChefNet.Configuracoes.Config.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
 
             Dim xEquation As New FunctionCalculator()
             xEquation.Arguments.Clear()
