@@ -608,6 +608,7 @@ NovaVez:
                             arzOrdem25 = FuncoesDados.Primeira_Maiscula(MyData.Tables(0).Rows(I).Item(5))
                         End If
                         If Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3")) Then
+                            CarregaCor(btnProduto25, MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3"))
                         End If
                         If MyData.Tables(0).Rows(I).Item(6) = True Then
                             btnProduto25.Visible = False
@@ -626,6 +627,7 @@ NovaVez:
                             arzOrdem26 = FuncoesDados.Primeira_Maiscula(MyData.Tables(0).Rows(I).Item(5))
                         End If
                         If Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3")) Then
+                            CarregaCor(btnProduto26, MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3"))
                         End If
                         If MyData.Tables(0).Rows(I).Item(6) = True Then
                             btnProduto26.Visible = False
@@ -644,6 +646,7 @@ NovaVez:
                             arzOrdem27 = FuncoesDados.Primeira_Maiscula(MyData.Tables(0).Rows(I).Item(5))
                         End If
                         If Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3")) Then
+                            CarregaCor(btnProduto27, MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3"))
                         End If
                         If MyData.Tables(0).Rows(I).Item(6) = True Then
                             btnProduto27.Visible = False
@@ -662,6 +665,7 @@ NovaVez:
                             arzOrdem28 = FuncoesDados.Primeira_Maiscula(MyData.Tables(0).Rows(I).Item(5))
                         End If
                         If Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3")) Then
+                            CarregaCor(btnProduto28, MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3"))
                         End If
                         If MyData.Tables(0).Rows(I).Item(6) = True Then
                             btnProduto28.Visible = False
@@ -680,6 +684,7 @@ NovaVez:
                             arzOrdem29 = FuncoesDados.Primeira_Maiscula(MyData.Tables(0).Rows(I).Item(5))
                         End If
                         If Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3")) Then
+                            CarregaCor(btnProduto29, MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3"))
                         End If
                         If MyData.Tables(0).Rows(I).Item(6) = True Then
                             btnProduto29.Visible = False
@@ -698,6 +703,7 @@ NovaVez:
                             arzOrdem30 = FuncoesDados.Primeira_Maiscula(MyData.Tables(0).Rows(I).Item(5))
                         End If
                         If Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3")) Then
+                            CarregaCor(btnProduto30, MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3"))
                         End If
                         If MyData.Tables(0).Rows(I).Item(6) = True Then
                             btnProduto30.Visible = False
@@ -716,6 +722,7 @@ NovaVez:
                             arzOrdem31 = FuncoesDados.Primeira_Maiscula(MyData.Tables(0).Rows(I).Item(5))
                         End If
                         If Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3")) Then
+                            CarregaCor(btnProduto31, MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3"))
                         End If
                         If MyData.Tables(0).Rows(I).Item(6) = True Then
                             btnProduto31.Visible = False
@@ -734,6 +741,7 @@ NovaVez:
                             arzOrdem32 = FuncoesDados.Primeira_Maiscula(MyData.Tables(0).Rows(I).Item(5))
                         End If
                         If Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3")) Then
+                            CarregaCor(btnProduto32, MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3"))
                         End If
                         If MyData.Tables(0).Rows(I).Item(6) = True Then
                             btnProduto32.Visible = False
@@ -752,6 +760,7 @@ NovaVez:
                             arzOrdem33 = FuncoesDados.Primeira_Maiscula(MyData.Tables(0).Rows(I).Item(5))
                         End If
                         If Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3")) Then
+                            CarregaCor(btnProduto33, MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3"))
                         End If
                         If MyData.Tables(0).Rows(I).Item(6) = True Then
                             btnProduto33.Visible = False
@@ -770,6 +779,7 @@ NovaVez:
                             arzOrdem34 = FuncoesDados.Primeira_Maiscula(MyData.Tables(0).Rows(I).Item(5))
                         End If
                         If Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3")) Then
+                            CarregaCor(btnProduto34, MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3"))
                         End If
                         If MyData.Tables(0).Rows(I).Item(6) = True Then
                             btnProduto34.Visible = False
@@ -788,6 +798,7 @@ NovaVez:
                             arzOrdem35 = FuncoesDados.Primeira_Maiscula(MyData.Tables(0).Rows(I).Item(5))
                         End If
                         If Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3")) Then
+                            CarregaCor(btnProduto35, MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3"))
                         End If
                         If MyData.Tables(0).Rows(I).Item(6) = True Then
                             btnProduto35.Visible = False
@@ -806,6 +817,7 @@ NovaVez:
                             arzOrdem36 = FuncoesDados.Primeira_Maiscula(MyData.Tables(0).Rows(I).Item(5))
                         End If
                         If Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2")) And Not IsDBNull(MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3")) Then
+                            CarregaCor(btnProduto36, MyData.Tables(0).Rows(I).Item("Botao Touch Cor 1"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 2"), MyData.Tables(0).Rows(I).Item("Botao Touch Cor 3"))
                         End If
                         If MyData.Tables(0).Rows(I).Item(6) = True Then
                             btnProduto36.Visible = False
