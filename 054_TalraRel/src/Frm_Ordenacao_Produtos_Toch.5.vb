@@ -233,6 +233,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
                 btnProduto25.ToolTipBotao = Nullo
                 btnProduto25.Visible = True
                 arzOrdem25 = Nullo
+                CorOriginal(btnProduto25)
 
 
                 btnProduto26.Imagem = Nothing
@@ -241,6 +242,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
                 btnProduto26.ToolTipBotao = Nullo
                 btnProduto26.Visible = True
                 arzOrdem26 = Nullo
+                CorOriginal(btnProduto26)
 
                 btnProduto27.Imagem = Nothing
                 btnProduto27.TagBotao = Nullo
@@ -248,6 +250,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
                 btnProduto27.ToolTipBotao = Nullo
                 btnProduto27.Visible = True
                 arzOrdem27 = Nullo
+                CorOriginal(btnProduto27)
 
                 btnProduto28.Imagem = Nothing
                 btnProduto28.TagBotao = Nullo
@@ -255,6 +258,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
                 btnProduto28.ToolTipBotao = Nullo
                 btnProduto28.Visible = True
                 arzOrdem28 = Nullo
+                CorOriginal(btnProduto28)
 
                 btnProduto29.Imagem = Nothing
                 btnProduto29.TagBotao = Nullo
@@ -262,6 +266,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
                 btnProduto29.ToolTipBotao = Nullo
                 btnProduto29.Visible = True
                 arzOrdem29 = Nullo
+                CorOriginal(btnProduto29)
 
                 btnProduto30.Imagem = Nothing
                 btnProduto30.TagBotao = Nullo
@@ -269,6 +274,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
                 btnProduto30.ToolTipBotao = Nullo
                 btnProduto30.Visible = True
                 arzOrdem30 = Nullo
+                CorOriginal(btnProduto30)
 
                 btnProduto31.Imagem = Nothing
                 btnProduto31.TagBotao = Nullo
@@ -276,6 +282,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
                 btnProduto31.ToolTipBotao = Nullo
                 btnProduto31.Visible = True
                 arzOrdem31 = Nullo
+                CorOriginal(btnProduto31)
 
                 btnProduto32.Imagem = Nothing
                 btnProduto32.TagBotao = Nullo
@@ -283,6 +290,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
                 btnProduto32.ToolTipBotao = Nullo
                 btnProduto32.Visible = True
                 arzOrdem32 = Nullo
+                CorOriginal(btnProduto32)
 
                 btnProduto33.Imagem = Nothing
                 btnProduto33.TagBotao = Nullo
@@ -290,6 +298,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
                 btnProduto33.ToolTipBotao = Nullo
                 btnProduto33.Visible = True
                 arzOrdem33 = Nullo
+                CorOriginal(btnProduto33)
 
                 btnProduto34.Imagem = Nothing
                 btnProduto34.TagBotao = Nullo
@@ -297,6 +306,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
                 btnProduto34.ToolTipBotao = Nullo
                 btnProduto34.Visible = True
                 arzOrdem34 = Nullo
+                CorOriginal(btnProduto34)
 
                 btnProduto35.Imagem = Nothing
                 btnProduto35.TagBotao = Nullo
@@ -304,6 +314,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
                 btnProduto35.ToolTipBotao = Nullo
                 btnProduto35.Visible = True
                 arzOrdem35 = Nullo
+                CorOriginal(btnProduto35)
 
                 btnProduto36.Imagem = Nothing
                 btnProduto36.TagBotao = Nullo
@@ -311,6 +322,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
                 btnProduto36.ToolTipBotao = Nullo
                 btnProduto36.Visible = True
                 arzOrdem36 = Nullo
+                CorOriginal(btnProduto36)
 
 
             End If
