@@ -20,9 +20,10 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
 
     ''' <summary>
     ''' Loads the subgroup named by this button's caption. When observations are tied to subgroups,
-    ''' they are reloaded first. Any exception is dropped by the empty Catch, with no message.
+    ''' they are reloaded first. Any exception restores the previous label and is shown in a message.
     ''' </summary>
     Private Sub btnGrupo8_OnCliqueDoMouse(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnGrupo8.OnCliqueDoMouse
+        Dim subgrupoAnterior As String = txtSubgrupoSelect.Text
         Try
             ' Not binds tighter than And, so this reads as "TrocandoOrdem and caption differs from
             ' arzGrupo". It runs before the empty-caption test, so during a reorder only the
@@ -31,8 +32,8 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
             ' A button with no caption has no subgroup to load. Returning here leaves the label,
             ' the counters and the products as they were.
             If btnGrupo8.Text = "" Then Exit Sub
-            ' The label changes before anything loads. If a load throws, the error is swallowed
-            ' and the label already names the new subgroup.
+            ' The label changes before anything loads. If a load throws, the previous label is
+            ' restored and the error is shown.
             txtSubgrupoSelect.Text = btnGrupo8.Text
             'limpando as observações selecionadas
             IndiceProdutos = 0
@@ -48,7 +49,8 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
             ' therefore load the same products.
             CarregaProduto(btnGrupo8.Text)
         Catch ex As Exception
-
+            txtSubgrupoSelect.Text = subgrupoAnterior
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
