@@ -45,6 +45,7 @@ Partial Class Frm_Reimpressao_Caixas
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_Reimpressao_Caixas))
         Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl()
         Me.lblAguarde = New DevExpress.XtraEditors.LabelControl()
@@ -61,10 +62,10 @@ Partial Class Frm_Reimpressao_Caixas
         Me.RepositoryItemLookUpEdit2 = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit()
         Me.GridView4 = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.Timer1 = New System.Windows.Forms.Timer()
-        Me.imlMenu = New System.Windows.Forms.ImageList()
-        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel()
-        Me.bmrMenu = New DevExpress.XtraBars.BarManager()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.imlMenu = New System.Windows.Forms.ImageList(Me.components)
+        Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
         Me.barMenu = New DevExpress.XtraBars.Bar()
         Me.cboMenuOperacoes = New DevExpress.XtraBars.BarSubItem()
         Me.btnMenuImprimir = New DevExpress.XtraBars.BarButtonItem()
