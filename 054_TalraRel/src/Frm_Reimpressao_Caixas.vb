@@ -325,6 +325,7 @@ Public Class Frm_Reimpressao_Caixas
                 File.Delete(strPath & strArquivoTxT)
             End If
             MontaMsgBox("Impressao solicitada !", 1, Config.paf_nome)
+            retorno = True
         Catch exp As Exception
             MontaMsgErro(exp.Message, True)
             MontaInsertErro(exp.Message)
