@@ -242,7 +242,8 @@ Public Class Frm_Teclado_Touch
             End Select
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            ControleTeclado1.CleanRetorno()
         End Try
 
     End Sub
