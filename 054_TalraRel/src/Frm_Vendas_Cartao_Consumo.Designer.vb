@@ -1331,7 +1331,8 @@ Partial Class FRM_Vendas_Cartao_Consumo
         '
         Me.btnMenuMsgPontoProducao.Caption = "Mensagem para Ponto de Produção"
         Me.btnMenuMsgPontoProducao.Id = 108
-        Me.btnMenuMsgPontoProducao.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.I), System.Windows.Forms.Keys))
+        Me.btnMenuMsgPontoProducao.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+                        Or System.Windows.Forms.Keys.I), System.Windows.Forms.Keys))
         Me.btnMenuMsgPontoProducao.Name = "btnMenuMsgPontoProducao"
         '
         'btnMenuDesperdicio
