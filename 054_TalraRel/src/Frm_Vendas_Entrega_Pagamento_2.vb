@@ -467,10 +467,10 @@ Partial Public Class FRM_Vendas_Entrega_Pagamento_2
             If ClearPgto = True Then ClearPgtoEntrega()
 
 
-            ' The upper bound is fixed when the loop starts, and each pass removes the last row.
+            ' Each pass removes one row, walking from the last row to the first.
             ' Rows that DeleteRowGrade refuses (printed deposit, TEF) stay in the grid.
-            For intRegistro As Integer = 0 To GridView2.DataRowCount - 1
-                Me.DeleteRowGrade(GridView2.DataRowCount - 1)
+            For intRegistro As Integer = GridView2.DataRowCount - 1 To 0 Step -1
+                Me.DeleteRowGrade(intRegistro)
             Next
 
             ' These shared fields are what the calling screen reads after this form closes, so
@@ -1186,28 +1186,6 @@ Partial Public Class FRM_Vendas_Entrega_Pagamento_2
 
             Next
 
-            ' The account slip is printed here, before the change checks below. Any rejection
-            ' after this point comes after the slip has already gone to the printer.
-            If Not ComCLS.C_decCampo(ComCLS.EntregaASSINADA) = 0 And Config.Config_Conta_Imprimir_Via_Cliente_Pendura = True And Not Config.Config_Cartao_Pre_Pago = True Then
-
-                Dim DataHoraFormatada As String = CDate2(Now) & Space(1) & CHora2(Now)
-
-                If Not ComCLS.ImprimeComprovanteFiado(Config.ConexaoDados, "CAIXA", "C:\ms\misterchefnet\misterchefnet.ini", ModuloClienteCodigo, Config.ConfigUsuarioNome, _
-                ComCLS.EntregaASSINADA, ModuloClienteLoja, DataHoraFormatada, StrCliente) Then
-                    Exit Function
-                End If
-
-                If ComCLS.TextoCaixaECF <> "" Then
-                    If Not UsarECF.ImprimeRelatorioGerencialECF(Config.Config_Perifericos_Modelo_ECF, ComCLS.TextoCaixaECF, "CONTA ASSINADA", Config.ConfigEstado, _
-                                                                 ComCLS.comTempECF, Config.Config_Perifericos_Serie_ECF, Config.ConexaoDadosLocal, _
-                                                                 Config.Config_Data_Movimento_ECF, Config.CaixaNumero, ClasseFuncoesGerais.ConfigLoja, _
-                                                                 Config.Config_Perifericos_Numero_ECF, _
-                                                                 True, ComCLS.Verifica_GECF_Remoto, True) Then
-                        MsgBox("Erro ao imprimir comprovante de assinada no ECF !", MsgBoxStyle.Exclamation, Config.paf_nome)
-                    End If
-                End If
-            End If
-
             ' Overpayment with no cash and no ticket is rejected when there are several rows. A
             ' single row is rejected only when heTEF is set.
             If ComCLS.C_decCampo(ColValor.SummaryText) > ComCLS.C_decCampo(FRM_Vendas_Entregas_Memoria.txtTotal.Text) And ComCLS.C_decCampo(ComCLS.EntregaDINHEIRO) = 0 And ComCLS.C_decCampo(ComCLS.EntregaTICKET) = 0 Then
@@ -1303,6 +1281,28 @@ Partial Public Class FRM_Vendas_Entrega_Pagamento_2
 
                         ComCLS.EntregaREPIQUE = False
 
+                    End If
+                End If
+            End If
+
+            ' The account slip is printed here, after the change and tip checks above, so an
+            ' attempt rejected by those checks prints nothing.
+            If Not ComCLS.C_decCampo(ComCLS.EntregaASSINADA) = 0 And Config.Config_Conta_Imprimir_Via_Cliente_Pendura = True And Not Config.Config_Cartao_Pre_Pago = True Then
+
+                Dim DataHoraFormatada As String = CDate2(Now) & Space(1) & CHora2(Now)
+
+                If Not ComCLS.ImprimeComprovanteFiado(Config.ConexaoDados, "CAIXA", "C:\ms\misterchefnet\misterchefnet.ini", ModuloClienteCodigo, Config.ConfigUsuarioNome, _
+                ComCLS.EntregaASSINADA, ModuloClienteLoja, DataHoraFormatada, StrCliente) Then
+                    Exit Function
+                End If
+
+                If ComCLS.TextoCaixaECF <> "" Then
+                    If Not UsarECF.ImprimeRelatorioGerencialECF(Config.Config_Perifericos_Modelo_ECF, ComCLS.TextoCaixaECF, "CONTA ASSINADA", Config.ConfigEstado, _
+                                                                 ComCLS.comTempECF, Config.Config_Perifericos_Serie_ECF, Config.ConexaoDadosLocal, _
+                                                                 Config.Config_Data_Movimento_ECF, Config.CaixaNumero, ClasseFuncoesGerais.ConfigLoja, _
+                                                                 Config.Config_Perifericos_Numero_ECF, _
+                                                                 True, ComCLS.Verifica_GECF_Remoto, True) Then
+                        MsgBox("Erro ao imprimir comprovante de assinada no ECF !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     End If
                 End If
             End If
@@ -1535,7 +1535,7 @@ Partial Public Class FRM_Vendas_Entrega_Pagamento_2
 
     Private Sub ClearTelaEP()
         If Not objEP.DataHoraAgendamento = "" Then
-            Me.cbTempoEntrega.Items.Remove(Me.cbTempoEntrega.SelectedItem)
+            Me.DsTempo.Tables(0).Rows.Remove(CType(Me.cbTempoEntrega.SelectedItem, DataRowView).Row)
             Me.cbTempoEntrega.SelectedIndex = 0
             objEP.clearMe()
         Else
