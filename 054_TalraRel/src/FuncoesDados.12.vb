@@ -291,6 +291,7 @@ Partial Public Module FuncoesDados
                 FrmBalcaoTouch.TopLevel = True
 
                 FrmBalcaoTouch.ShowDialog(owner)
+                FrmBalcaoTouch.Dispose()
 
                 retorno = True
                 Exit While
@@ -412,6 +413,7 @@ Partial Public Module FuncoesDados
             ret = False
             Return ret
         Finally
+            If webresp IsNot Nothing Then webresp.Close()
             webresp = Nothing
         End Try
 
