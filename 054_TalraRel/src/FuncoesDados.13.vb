@@ -48,9 +48,10 @@ Partial Public Module FuncoesDados
             Ok = True
 
         Catch ex As Exception
+            MsgBox("Erro ao copiar o arquivo :" & vbCrLf & Dir1 & vbCrLf & "para :" & vbCrLf & Dir2 & vbCrLf & ex.Message, vbCritical, "Gerenciador de Backup")
         End Try
 
-        ' Every exception is swallowed, leaving Ok False as the only signal.
+        ' Every exception is shown to the user and leaves Ok False.
         Return Ok
 
     End Function
