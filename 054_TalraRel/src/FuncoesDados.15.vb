@@ -506,13 +506,14 @@ Partial Module FuncoesDados
 
     ''' <summary>
     ''' Fills Controle with discount types, using image index 0 for every row, because IndiceImagem
-    ''' is never assigned. The connection is closed only when every row is added.
+    ''' is never assigned. The connection is closed on every path.
     ''' </summary>
     Public Function SelecionaTipoDesconto(ByVal StringConexao As String, ByVal Controle As ListView) As Boolean
         SelecionaTipoDesconto = False
+        Dim CnxStringDados As SqlClient.SqlConnection = Nothing
         Try
             Dim ComandoStringDados As SqlClient.SqlCommand
-            Dim CnxStringDados As New SqlClient.SqlConnection(StringConexao)
+            CnxStringDados = New SqlClient.SqlConnection(StringConexao)
             Dim strResultado As String = "Execute Descontos_Tipos_Carrega_Grade"
             Dim LeTabelas As SqlClient.SqlDataReader
             Dim IndiceImagem As Integer
@@ -530,6 +531,10 @@ Partial Module FuncoesDados
             SelecionaTipoDesconto = True
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If CnxStringDados IsNot Nothing Then
+                CnxStringDados.Close()
+            End If
         End Try
     End Function
 
