@@ -39,8 +39,8 @@ Partial Public Module FuncoesDados
             End If
 
             ' The discount is spread over the items only for a PedidoVenda with a positive
-            ' discount.
-            If ComCLS.FrmVenda = "PedidoVenda" And ComCLS.DescontoNormal > 0 Then
+            ' discount from X1, X2 or ZR. A registered discount has already set each item's share.
+            If ComCLS.FrmVenda = "PedidoVenda" And ComCLS.DescontoNormal > 0 And (ComCLS.CodigoDesconto = "X1" Or ComCLS.CodigoDesconto = "X2" Or ComCLS.CodigoDesconto = "ZR") Then
                 ' Porcentagem is the discount's share of the bill. For example, a discount of 10
                 ' on a bill of 200 gives 0.05, so an item totalling 60 gets 3.
                 Dim Porcentagem As Double = ComCLS.DescontoNormal / vlrConta
