@@ -178,6 +178,8 @@ Partial Public Module FuncoesDados
 
             If Not ds Is Nothing Then ds.Dispose()
 
+            BackupBDSegurancaEmXML = True
+
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Config.paf_nome)
         End Try
@@ -207,6 +209,7 @@ Partial Public Module FuncoesDados
             ' The screen name passed here must match the name under which rights are stored.
             If Not ComCLS.ChecaDireitoAcesso("CADASTRO DE BAIRROS", Config.ConfigUsuarioCodigo, "", CStr(0), CStr(0), CStr(0), CStr(1)) Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             ' The original web flag is saved before it is overwritten, so VoltaTemOriginalWEB can
@@ -217,6 +220,8 @@ Partial Public Module FuncoesDados
             End If
             Config.TemWEB = WebS
             If Not TrocaLojaPadrao() Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             tela = New FRM_Cadastro_Bairros
@@ -226,8 +231,10 @@ Partial Public Module FuncoesDados
             tela.Gravar = ComCLS.Retorno2
             tela.Excluir = ComCLS.Retorno3
             tela.ShowDialog()
-            ' If this call fails, the function exits before the web flag and user are restored.
+            ' If this call fails, the web flag and user are restored before the function exits.
             If Not TrocaLojaPadrao() Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If Not VoltaTemOriginalWEB() Then
@@ -313,6 +320,7 @@ Partial Public Module FuncoesDados
             End If
             If Not ComCLS.ChecaDireitoAcesso("CADASTRO DE CLIENTES", Config.ConfigUsuarioCodigo, "", CStr(0), CStr(0), CStr(0), CStr(1)) Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If Not ValorTemOriginalWEB() Then
@@ -415,6 +423,7 @@ Partial Public Module FuncoesDados
             End If
             If Not ComCLS.ChecaDireitoAcesso("CADASTRO DE CONTAS A PAGAR", Config.ConfigUsuarioCodigo, "", CStr(0), CStr(0), CStr(0), CStr(1)) Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If Not ValorTemOriginalWEB() Then
@@ -569,6 +578,7 @@ Partial Public Module FuncoesDados
             ' Nothing is passed where the other screens pass "".
             If Not ComCLS.ChecaDireitoAcesso("CADASTRO DE FUNCIONÁRIOS", Config.ConfigUsuarioCodigo, Nothing, CStr(0), CStr(0), CStr(0), CStr(1)) Then
                 MontaMsgBox("Acesso negado !", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If ValorTemOriginalWEB() Then
