@@ -42,6 +42,7 @@ Partial Public Module FuncoesDados
 
             ' REGRA 3 - VERIFICANDO O ARRAZAMENTO DE DADOS COM O USUÁRIO ARMAZENADO LOGADO
             If ComCLS.acessoConfirma("CADASTRO DE GRUPO E SUBGRUPO", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1, True) = False Then
+                VoltaUsuarioLogado()
                 Return retorno
             End If
 
@@ -50,12 +51,15 @@ Partial Public Module FuncoesDados
             If ValorTemOriginalWEB() = True Then
                 Config.TemWEB = ComWEB
             Else
+                VoltaUsuarioLogado()
                 Return retorno
             End If
 
             ' The same call is repeated after the dialog to switch the store setting back, so keep
             ' the two calls paired around ShowDialog.
             If TrocaLojaPadrao() = False Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
                 Return retorno
             End If
 
@@ -65,6 +69,7 @@ Partial Public Module FuncoesDados
             dialog.arzUpdate = ComCLS.Retorno2
             dialog.arzDelete = ComCLS.Retorno3
             dialog.ShowDialog()
+            dialog.Dispose()
 
             ' Teardown runs in reverse of setup: store first, then the web flag, then the user.
             If TrocaLojaPadrao() = False Then
@@ -83,6 +88,7 @@ Partial Public Module FuncoesDados
             Return True
 
         Catch ex As Exception
+            VoltaUsuarioLogado()
             MsgBox(ex.Message)
             Return retorno
         End Try
@@ -115,6 +121,7 @@ Partial Public Module FuncoesDados
             'REGRA 3 - VERIFICANDO O ARRAZAMENTO DE DADOS COM O USUÁRIO ARMAZENADO LOGADO
             If ComCLS.ChecaDireitoAcesso("LIVRO CAIXA", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
