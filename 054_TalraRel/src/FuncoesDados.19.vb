@@ -38,7 +38,7 @@ Partial Public Module FuncoesDados
                 End If
             End If
 
-            If ComCLS.ChecaDireitoAcesso("RETORNO DE COMODATO", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 1, 1, 0, 1) = False Then
+            If ComCLS.ChecaDireitoAcesso("CADASTRO MIX LOJA", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 1, 1, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, ClassesDraveDex.Configuracoes.Config.paf_nome)
                 Exit Function
             End If
