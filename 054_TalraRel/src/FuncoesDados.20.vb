@@ -35,6 +35,7 @@ Partial Public Module FuncoesDados
             End If
 
             If ComCLS.acessoConfirma("CADASTRO DE PRODUTOS", Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1, True) = False Then
+                VoltaUsuarioLogado()
                 Return False
             End If
 
@@ -45,6 +46,8 @@ Partial Public Module FuncoesDados
             End If
 
             If TrocaLojaPadrao() = False Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
                 Return False
             End If
 
@@ -96,6 +99,7 @@ Partial Public Module FuncoesDados
             End If
 
             If ComCLS.acessoConfirma("ORDENACAO PRODUTOS TOUCH", Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1, True) = False Then
+                VoltaUsuarioLogado()
                 Return False
             End If
 
@@ -147,6 +151,7 @@ Partial Public Module FuncoesDados
             End If
 
             If ComCLS.ChecaDireitoAcesso("FUNÇÕES ADMINISTRATIVAS", Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
+                VoltaUsuarioLogado()
                 MsgBox("Acesso negado !", vbExclamation, Configuracoes.Config.paf_nome)
                 Exit Function
             End If
@@ -192,6 +197,7 @@ Partial Public Module FuncoesDados
             End If
 
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE TICKETS", Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
+                VoltaUsuarioLogado()
                 MontaMsgBox("Acesso negado!", 3, Configuracoes.Config.paf_nome)
                 Exit Function
             End If
