@@ -330,8 +330,9 @@ Partial Public Module FuncoesDados
             End If
 
             ' The same store call runs again after the viewer closes; a failure at either point
-            ' returns False and skips the remaining steps.
+            ' restores the logged user and returns False.
             If TrocaLojaPadrao() = False Then
+                VoltaUsuarioLogado()
                 TelaVisualizaCupons = False
                 Exit Function
             End If
@@ -339,9 +340,11 @@ Partial Public Module FuncoesDados
             With New FRM_Visualiza_Cupons
                 .arzTipo = TipoTela
                 .ShowDialog()
+                .Dispose()
             End With
 
             If TrocaLojaPadrao() = False Then
+                VoltaUsuarioLogado()
                 TelaVisualizaCupons = False
                 Exit Function
             End If
