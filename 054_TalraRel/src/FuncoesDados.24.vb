@@ -145,6 +145,7 @@ Partial Public Module FuncoesDados
             ' user is current at that point.
             If ComCLS.ChecaDireitoAcesso("INVENTÁRIO", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -193,6 +194,7 @@ Partial Public Module FuncoesDados
             End If
 
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE COMPOSIÇÕES", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
+                VoltaUsuarioLogado()
                 MsgBox("Acesso negado!", MsgBoxStyle.Exclamation, Config.paf_nome)
                 Exit Function
             End If
@@ -253,6 +255,7 @@ Partial Public Module FuncoesDados
             End If
 
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE IDENTIFICADORES", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
+                VoltaUsuarioLogado()
                 MsgBox("Acesso negado!", MsgBoxStyle.Exclamation, Config.paf_nome)
                 Exit Function
             End If
@@ -313,6 +316,7 @@ Partial Public Module FuncoesDados
             End If
 
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE PRODUTOS HAPPY HOUR", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
+                VoltaUsuarioLogado()
                 MsgBox("Acesso negado!", MsgBoxStyle.Exclamation, Config.paf_nome)
                 Exit Function
             End If
