@@ -85,7 +85,7 @@ Partial Module FuncoesDados
                 If Not Controle.Items(Indice).SubItems(0).Text.StartsWith("-------") Then subItem = Controle.Items(Indice).SubItems(ColunasLista.Col_Adicional).Text
                 AdNumero = CInt(subItem)
 
-                _flagHappyHour_Pedido = claHappyHour.VerificaProdutoHappyHour(Convert.ToInt64(Controle.Items(Indice).SubItems(0).Text), Mesa, CInt(Convert.ToInt64(Controle.Items(Indice).SubItems(6).Text)))
+                If Not Controle.Items(Indice).SubItems(0).Text.StartsWith("-------") And Not Controle.Items(Indice).SubItems(0).Text.StartsWith(">") Then _flagHappyHour_Pedido = claHappyHour.VerificaProdutoHappyHour(Convert.ToInt64(Controle.Items(Indice).SubItems(0).Text), Mesa, CInt(Convert.ToInt64(Controle.Items(Indice).SubItems(6).Text)))
 
                 If ItemUltimo Then
                     If varIdRegistroContingencia <> 2 And
