@@ -166,6 +166,11 @@ FimCancela:
                 Cmd += C_numCampo(Mesa)
                 Cmd += "," & C_numCampo(itemCount)
                 Cmd += "," & C_numCampo(itemCod)
+            Else
+                Cmd = "Execute Produto_Seleciona_Observacao "
+                Cmd += C_numCampo(Mesa)
+                Cmd += "," & C_numCampo(itemCount)
+                Cmd += "," & C_numCampo(itemCod)
             End If
             If ComCLS.CampoOptional(Config.ConexaoDados, Cmd, , , "Observação") = False Then ok = False : GoTo Fim1
             If ComADD = True Then
@@ -317,6 +322,7 @@ Fim1:
             FRM.EnderecoFaltaArz = CampoFaltaArz
             FRM.txtCPF.Tag = IIf(flgCPFObrigatorio, "S", "N")
             FRM.ShowDialog()
+            FRM.Dispose()
             If ComCLS.NewRegistroCadastrado = "" Then
                 ok = False : GoTo Fim1
             End If
@@ -352,6 +358,8 @@ Fim1:
             FRM.Formulario = FRM
             FRM.ShowDialog()
             RetiradaBalcao = FRM.ArmazenaRetiradaBalcao
+            FRM.Formulario = Nothing
+            FRM.Dispose()
             If ComCLS.TempoPrevistoTelaEntrega = "" Then
                 ok = False : GoTo Fim1
             End If
