@@ -278,7 +278,7 @@ Partial Public Module FuncoesDados
                     Exit Function
                 End If
             End If
-            If ComCLS.ChecaDireitoAcesso("CADASTRO DE TIPO DE NOTA – CONFIGURAÇÕES", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
+            If ComCLS.ChecaDireitoAcesso("CADASTRO DE REGIÕES", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
                 Exit Function
             Else
