@@ -20,11 +20,12 @@ Partial Module FuncoesDados
     ''' </summary>
     Public Function LimpaMemoriaECFRestaurante(ByVal Mesa As String, ByVal ContadorInteiros As String, ByVal Encerrado As Boolean, ByVal ImprimirConferenciaProdutos As Boolean, ByVal RegimeEspecial As Boolean) As Boolean
         LimpaMemoriaECFRestaurante = False
+        Dim Cmd_Cx_Rest_Reader As SqlClient.SqlDataReader = Nothing
+        Dim Conexao As SqlClient.SqlConnection = Nothing
 
         Try
             Dim Conexao_Cmd_Cx_Rest As New SqlClient.SqlCommand
-            Dim Cmd_Cx_Rest_Reader As SqlClient.SqlDataReader
-            Dim Conexao As New SqlClient.SqlConnection(Config.ConexaoDados)
+            Conexao = New SqlClient.SqlConnection(Config.ConexaoDados)
             Dim Contador As Integer
             Contador = 1 'PerguntaCancelarCupomEmitido
 
@@ -61,6 +62,9 @@ Partial Module FuncoesDados
             LimpaMemoriaECFRestaurante = True
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If Cmd_Cx_Rest_Reader IsNot Nothing Then Cmd_Cx_Rest_Reader.Close()
+            If Conexao IsNot Nothing Then Conexao.Dispose()
         End Try
     End Function
 
