@@ -257,9 +257,11 @@ Partial Public Module FuncoesDados
 
         ' Destino keeps its case and has quotes doubled, unlike Formata_Texto_Dados; each row gets
         ' a new GUID and starts with Impresso = 0.
-        StrSql = "Insert into [Status Impressão] (Destino,Impresso,Data,Guid) Values ('" & Replace(Destino, "'", "''") & "',0,CONVERT(DATETIME, '2005-05-09', 102)," & Formata_Texto_Dados(TextoGuia) & " )"
+        StrSql = "Insert into [Status Impressão] (Destino,Impresso,Data,Guid) Values ('" & Replace(Destino, "'", "''") & "',0,GETDATE()," & Formata_Texto_Dados(TextoGuia) & " )"
         If Not Inserir_Registro(ConexaoFuncoesDados, StrSql) Then
             Gerar_Numero_Controle_Impresso = ""
+        Else
+            Gerar_Numero_Controle_Impresso = TextoGuia
         End If
     End Function
 
