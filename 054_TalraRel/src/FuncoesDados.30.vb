@@ -37,6 +37,7 @@ Partial Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE MOTIVOS DE PONTOS DE FRANQUIAS", Configuracoes.Config.ConfigUsuarioCodigo) = False Then
                 MontaMsgBox("Acesso negado!", 3, Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -73,6 +74,7 @@ Partial Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("RELAÇÃO DE PONTOS DE FRANQUIAS", Configuracoes.Config.ConfigUsuarioCodigo) = False Then
                 MontaMsgBox("Acesso negado!", 3, Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -109,6 +111,7 @@ Partial Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE RUAS E CEP", Configuracoes.Config.ConfigUsuarioCodigo) = False Then
                 MontaMsgBox("Acesso negado!", 3, Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If ValorTemOriginalWEB() = False Then TelaCadastroRuasCEP = False : Exit Function
@@ -193,6 +196,7 @@ Partial Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("REAJUSTE DE PREÇO DOS PRODUTOS", Configuracoes.Config.ConfigUsuarioCodigo) = False Then
                 MontaMsgBox("Acesso negado!", 3, Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
