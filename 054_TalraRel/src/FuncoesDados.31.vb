@@ -174,6 +174,7 @@ Partial Module FuncoesDados
             ' Config.ConfigUsuarioCodigo at this point.
             If ComCLS.ChecaDireitoAcesso("SINTEGRA", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             ' Saves the current TemWEB before WebS overwrites it. VoltaTemOriginalWEB after the
