@@ -205,6 +205,7 @@ Proximo:
             ' after the optional password step.
             If ComCLS.ChecaDireitoAcesso("VISUALIZA RESUMO DE MOVIMENTO", Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado !", 3, Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             Dim Frm_Envia_Nota As New FRM_Visualiza_Resumo
@@ -290,6 +291,7 @@ Proximo:
             End If
             If ComCLS.ChecaDireitoAcesso("CONTROLE DE TABLITA", Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado !", 3, Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             Dim FRMControleTablita As New FRM_Controle_Tablita
