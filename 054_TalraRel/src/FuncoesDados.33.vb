@@ -243,6 +243,7 @@ Partial Public Module FuncoesDados
             If Not ComCLS.ChecaDireitoAcesso(TelaAcesso, ClassesMisterChefNet.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
 
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
