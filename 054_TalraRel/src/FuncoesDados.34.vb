@@ -137,6 +137,7 @@ Partial Public Module FuncoesDados
                     Tela.Focus()
                     MsgBox("Arquivo de resposta não encontrado !", MsgBoxStyle.Critical, "TEF")
                     UsarTEF.Limpa_Arquivos_TEF(TipoTEF)
+                    Return False
                 End If
 
 
@@ -245,11 +246,11 @@ Partial Public Module FuncoesDados
 
         Dim enviacomando As SqlCommand
 
-        Dim lerdadosenvia As SqlDataReader
+        Dim lerdadosenvia As SqlDataReader = Nothing
 
         Dim retorno As Boolean = False
 
-        Dim Cn3 As SqlConnection
+        Dim Cn3 As SqlConnection = Nothing
 
         Try
 
@@ -369,6 +370,13 @@ Partial Public Module FuncoesDados
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If lerdadosenvia IsNot Nothing AndAlso lerdadosenvia.IsClosed = False Then
+                lerdadosenvia.Close()
+            End If
+            If Cn3 IsNot Nothing Then
+                Cn3.Close()
+            End If
         End Try
 
         Return retorno
@@ -632,6 +640,8 @@ Partial Public Module FuncoesDados
             TelaLoja.ShowDialog()
 
             NumeroLoja = TelaLoja.NumeroLoja
+
+            TelaLoja.Dispose()
 
             If NumeroLoja <> "" Then
                 retorno = True
