@@ -223,7 +223,7 @@ Partial Public Module FuncoesDados
                 Tela.ShowDialog()
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
