@@ -137,7 +137,7 @@ Partial Public Module FuncoesDados
                 StrSql += "    ,E.IndicadorNaturezaOperacaoISSQN "
                 StrSql += "    ,O.[AcrescimoFracionado] "
                 StrSql += "ORDER BY "
-                StrSql += vbTab & "O.[Código Produto], [Preço Original] DESC"
+                StrSql += vbTab & "O.[Código Produto], [Preço Original] DESC "
 
                 If vendaSat Then
                     ' This reads the items back ordered by NumeroItem and drops #temp in the same
@@ -243,7 +243,7 @@ Partial Public Module FuncoesDados
                 StrSql += "    ,oi.Fonte "
                 StrSql += "    ,E.IndicadorNaturezaOperacaoISSQN "
                 StrSql += "ORDER BY "
-                StrSql += vbTab & "O.[Código Produto], [Preço Original] DESC"
+                StrSql += vbTab & "O.[Código Produto], O.[Preço] DESC "
 
                 If vendaSat Then
                     StrSql += " SELECT * FROM #Temp ORDER BY NumeroItem " & _
@@ -387,6 +387,7 @@ Partial Public Module FuncoesDados
             Processos.Start()
             ' Close only frees this Process object; the started program keeps running.
             Processos.Close()
+            CallAplicativoRemoto = True
 
         Catch ex As Exception
 
@@ -526,7 +527,7 @@ Partial Public Module FuncoesDados
 
             ' True when a level-2 account named PlanoDois yields its parent account name through
             ' [Plano 1]. The name is passed through crtTexto.
-            If ComCLS.CampoOptional(StringConnR, "SELECT (SELECT [Nome Conta] FROM [Plano de Contas] WHERE [Código Conta] = P.[Plano 1]) as [Nome Conta] FROM [Plano de Contas] P WHERE (P.[Plano 1] IS NOT NULL Or P.[Plano 1] <> '') AND P.[Número Plano] = 2 AND P.[Nome Conta] = " & crtTexto(PlanoDois), TemWEB, True, "Nome Conta") = True Then
+            If ComCLS.CampoOptional(StringConnR, "SELECT (SELECT [Nome Conta] FROM [Plano de Contas] WHERE [Código Conta] = P.[Plano 1]) as [Nome Conta] FROM [Plano de Contas] P WHERE (P.[Plano 1] IS NOT NULL And P.[Plano 1] <> '') AND P.[Número Plano] = 2 AND P.[Nome Conta] = " & crtTexto(PlanoDois), TemWEB, True, "Nome Conta") = True Then
                 CampoPlanoUm = True
                 Exit Function
             End If
