@@ -112,7 +112,7 @@ Partial Public Module FuncoesDados
 
             End If
 
-            If ComCLS.CampoOptional(Config.ConexaoDados, "DECLARE @Codigo_1 [NVARCHAR](100) SELECT @Codigo_1 =[Código Conta] FROM [Plano de Contas] WHERE [Nome Conta] = " + crtTexto(AtualPlano1) + " SELECT COUNT(*) as [Valor] FROM [Plano de Contas] WHERE [Plano 1] = @Codigo_1 AND [Nome Conta] = " + crtTexto(AtualPlano2), Config.TemWEB, True, "Valor") = False Then
+            If ComCLS.CampoOptional(Config.ConexaoDados, "DECLARE @Codigo_1 [NVARCHAR](100) SELECT @Codigo_1 =[Código Conta] FROM [Plano de Contas] WHERE [Nome Conta] = " + crtTexto(AtualPlano1) + " And [Número Plano] = 1 SELECT COUNT(*) as [Valor] FROM [Plano de Contas] WHERE [Plano 1] = @Codigo_1 AND [Nome Conta] = " + crtTexto(AtualPlano2), Config.TemWEB, True, "Valor") = False Then
                 Return False
             End If
 
@@ -253,6 +253,8 @@ Partial Public Module FuncoesDados
 
         TelaCadastroReducaoZ = False
 
+        Dim TrocouWEB As Boolean = False
+
         Try
 
             If Not UsuarioArmazenaLogado() Then Return False
@@ -264,13 +266,17 @@ Partial Public Module FuncoesDados
                 If Not UsuarioTrocaLogado() Then Return False
             End If
 
-            If Not ComCLS.acessoConfirma("CADASTRO DE DADOS DE REDUÇÃO Z", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1, True) Then Return False
+            If Not ComCLS.acessoConfirma("CADASTRO DE DADOS DE REDUÇÃO Z", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1, True) Then
+                VoltaUsuarioLogado()
+                Return False
+            End If
 
             ' Config.TemWEB is switched only when its original value could be stored, so
             ' VoltaTemOriginalWEB can restore it afterwards.
             If ValorTemOriginalWEB() Then
                 'troca o padrão para web
                 Config.TemWEB = TemWEB
+                TrocouWEB = True
             Else
                 'sai
                 Return False
@@ -291,6 +297,7 @@ Partial Public Module FuncoesDados
 
             If Not TrocaLojaPadrao() Then Return False
 
+            TrocouWEB = False
             If Not VoltaTemOriginalWEB() Then Return False
 
             If VoltaUsuarioLogado() Then
@@ -305,6 +312,11 @@ Partial Public Module FuncoesDados
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If TrocouWEB Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
+            End If
         End Try
 
     End Function
