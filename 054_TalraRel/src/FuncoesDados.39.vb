@@ -464,13 +464,14 @@ Partial Public Module FuncoesDados
 
                     ' With a single report, the "998" markers are blanked instead of used as split
                     ' points.
-                    ComCLS.TextoCaixaECF = Replace(ComCLS.TextoCaixaECF, "998", Space(1))
+                    ComCLS.TextoCaixaECF = System.Text.RegularExpressions.Regex.Replace(ComCLS.TextoCaixaECF, "(?m)^ *998 *(?=\r?$)", Space(1))
 
                     If Not UsarECF.ImprimeRelatorioGerencialECF(ClassesMisterChefNet.Configuracoes.Config.Config_Perifericos_Modelo_ECF, ComCLS.TextoCaixaECF, "Producao", ClassesMisterChefNet.Configuracoes.Config.ConfigEstado, ComCLS.comTempECF, ClassesMisterChefNet.Configuracoes.Config.Config_Perifericos_Serie_ECF, ClassesMisterChefNet.Configuracoes.Config.ConexaoDadosLocal, ClassesMisterChefNet.Configuracoes.Config.Config_Data_Movimento_ECF, ClassesMisterChefNet.Configuracoes.Config.CaixaNumero, ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja, ClassesMisterChefNet.Configuracoes.Config.Config_Perifericos_Numero_ECF, True, ComCLS.Verifica_GECF_Remoto(), True, "") Then
                         MsgBox("Erro ao imprimir os tickets 1 a 1 no ECF!", MsgBoxStyle.Critical, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
+                        Return False
                     End If
 
-                    ' A failed print here is only shown as a message, and True is still returned.
+                    ' A failed print here is shown as a message and returns False.
                     Return True
 
                 End If
@@ -483,6 +484,8 @@ Partial Public Module FuncoesDados
                     ticket_1a1 = Util.Texto.le_linha(ComCLS.TextoCaixaECF, it)
 
                     If Trim(ticket_1a1) = "998" Or (it = total_linhas And ticket_1a1_aux <> "") Then
+
+                        If Trim(ticket_1a1) <> "998" Then ticket_1a1_aux = ticket_1a1_aux + ticket_1a1 + vbCrLf
 
                         ContTickts = ContTickts + 1
 
