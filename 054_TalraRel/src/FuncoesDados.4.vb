@@ -255,10 +255,10 @@ Partial Public Module FuncoesDados
         cs.ConnectionString = strconn
         s = cs.CreateCommand   'Create Command Object
         s.CommandText = consulta
-        cs.Open()
-        sr = s.ExecuteReader
         Numero_Linhas = "0"
         Try
+            cs.Open()
+            sr = s.ExecuteReader
             Controle.Items.Clear()
             While sr.Read
                 codigo = CType(sr(0), String)
@@ -269,6 +269,7 @@ Partial Public Module FuncoesDados
                 itmD.SubItems.Add(sr(4))
                 Controle.Items.Add(itmD)
             End While
+            Numero_Linhas = CStr(Controle.Items.Count)
             Return True
         Catch ex As Exception
             CarregaListTotal = False
@@ -292,7 +293,7 @@ Partial Public Module FuncoesDados
             da = New SqlDataAdapter(IQuery, conn)
             da.Fill(tb)
             Numero_Linhas = CStr(tb.Rows.Count)
-            Controle.TableStyles.Add(Estilo)
+            If Not Controle.TableStyles.Contains(Estilo) Then Controle.TableStyles.Add(Estilo)
             Controle.DataSource = tb
             Return True
         Catch ex As Exception
