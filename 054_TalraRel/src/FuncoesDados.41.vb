@@ -98,17 +98,18 @@ Partial Public Module FuncoesDados
                                         If telaTP = "Entrega" Or Not InStr(telaTP, "Contingência") = 0 Or getPed() Then
                                             Cancela_Item_ECF = True
                                             totItensFracaoCanc = totItensFracaoCanc + 1
+                                            ' Image 3 is the cancelled marker that the check above
+                                            ' reads.
+                                            Controle.Items(i).ImageIndex = 3
                                         Else
                                             If UsarECF.CancelaItemECF(Configuracoes.Config.Config_Perifericos_Modelo_ECF, itemCancela, Configuracoes.Config.TerminalNumero, ClasseFuncoesGerais.ConfigLoja, ComCLS.comTempECF, Configuracoes.Config.ConexaoDadosLocal, Configuracoes.Config.Config_Perifericos_Serie_ECF, Configuracoes.Config.Config_Perifericos_Numero_ECF) Then
                                                 Cancela_Item_ECF = True
                                                 totItensFracaoCanc = totItensFracaoCanc + 1
+                                                Controle.Items(i).ImageIndex = 3
                                             End If
                                         End If
 
                                         Thread.Sleep(300)
-                                        ' Image 3 is the cancelled marker that the check above
-                                        ' reads.
-                                        Controle.Items(i).ImageIndex = 3
                                         Controle.Refresh()
 
                                     End If
@@ -221,7 +222,7 @@ Partial Public Module FuncoesDados
                 valorDesconto = comboDesconto.Resumo.ValorCombos + valorDescontoProdutoCombo
 
                 If lblTextoDesconto IsNot Nothing Then
-                    If comboDesconto.Resumo.QtdeCombo + contadorDescontoTelaDeDesconto > 0 Then
+                    If qtdeCombo + contadorDescontoTelaDeDesconto > 0 Then
                         lblTextoDesconto.Text = "Desconto: (" + (qtdeCombo + contadorDescontoTelaDeDesconto).ToString() + ")"
                         ComCLS.ExpliqueDescontoCombo = String.Format("Desconto Combo - Qtde: {0:000}, Valor: {1:C}", qtdeCombo, valorDesconto)
                     Else
@@ -448,7 +449,7 @@ Partial Public Module FuncoesDados
                 ' An empty answer means the keypad was closed without a value, and the function
                 ' returns False.
                 If RespostaInputBoxTouch = "" Then
-                    RespostaInputBoxTouch = False
+                    TelaInputBoxPadraoTouch = False
                     Exit Function
                 ElseIf Not IsNumeric(RespostaInputBoxTouch) Then
                     MsgBox("Apenas numeros serão aceitos !", MsgBoxStyle.Exclamation, Config.paf_nome)
