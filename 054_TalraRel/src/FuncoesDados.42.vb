@@ -158,6 +158,7 @@ Partial Public Module FuncoesDados
 
             Dim frm As New FRM_CadastroFidelidadeWeb
             frm.ShowDialog()
+            Return True
 
         Catch ex As Exception
             ' Errors from the screen are shown in a message box and not passed on to the caller.
@@ -174,6 +175,7 @@ Partial Public Module FuncoesDados
 
             Dim frm As New FRM_Gera_Remessa_Debito_Automatico
             frm.ShowDialog()
+            Return True
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -190,6 +192,7 @@ Partial Public Module FuncoesDados
 
             Dim frm As New FRM_Gera_Fatura_Royalty
             frm.ShowDialog()
+            Return True
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -211,6 +214,7 @@ Partial Public Module FuncoesDados
 
     Public Function ProcessarRecebimentoComanda(ByVal guidVenda As Guid, ByVal numeroMesa As String, ByVal valorTotalConta As String, ByVal valorSubtotal As String, ByVal valorServico As String, ByVal valorDesconto As String, ByVal valorAcrescimoFracionado As String) As Boolean
         Dim ModoSistemaOrigemBKP As ClassesMisterChefNet.Configuracoes.ModoSistema = Config.MODO_SISTEMA
+        Dim PedirDadosConsumidorBKP As Boolean = Config.Config_Pedir_Dados_Consumidor_ECF
         Dim first As Boolean = False
         Try
             'RECEBIMENTOTEFCOMANDA
@@ -255,6 +259,7 @@ Partial Public Module FuncoesDados
                                 Dim cartao As Object
 
                                 cartao = New CartaoCredito
+                                total = 0
                                 For i = 0 To dt.Rows.Count - 1
 
                                     cartao = New CartaoCredito
@@ -396,6 +401,7 @@ Partial Public Module FuncoesDados
                 End If
                 Config.DefineModoSistema("a", ModoSistemaOrigemBKP.ToString)
             End If
+            Config.Config_Pedir_Dados_Consumidor_ECF = PedirDadosConsumidorBKP
         End Try
         Return False
     End Function
@@ -461,10 +467,10 @@ Partial Public Module FuncoesDados
             End If
 
             Dim msgErro As String = "p_Obter_Loja_Por_ID " & Util.Numero.banco(ClasseFuncoesGerais.ConfigLoja, False)
-            ' A failed read only shows a message. The client is still built from whatever Retorno1
-            ' holds at that point.
+            ' A failed read shows a message and no client is built.
             If Not ComCLS.CampoOptional(conexao, msgErro, False, False, "NomeCertificado") Then
                 MessageBox.Show("Erro ao recuperar informações da loja.", Config.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return Nothing
             End If
 
             NFeWSCommunicator = New NFeWSCommunicator(ComCLS.Retorno1)
