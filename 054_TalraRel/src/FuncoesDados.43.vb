@@ -47,6 +47,7 @@ Partial Public Module FuncoesDados
                                              0, 0, 0, 1) Then
 
                 MsgBox("Acesso negado !", MsgBoxStyle.Exclamation, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Return False
             End If
 
@@ -66,6 +67,8 @@ Partial Public Module FuncoesDados
 
             'Inicia a comunicação com o TEF 
             If Not IniciarComunicacaoTefViaDll(tef) Then
+                TrocaLojaPadrao()
+                VoltaUsuarioLogado()
                 Return False
             End If
 
@@ -91,7 +94,7 @@ Partial Public Module FuncoesDados
                 Return False
             End If
 
-            Return True
+            Return pagamentoTef IsNot Nothing
 
         Catch ex As Exception
             ' After an exception, the function falls through and returns the default False.
@@ -275,16 +278,16 @@ Partial Public Module FuncoesDados
                 If Config.MODO_SISTEMA = 5 Or Config.MODO_SISTEMA = 3 Or Config.MODO_SISTEMA = 11 Then
                     resultadostef = New ResultadoTransacaoTEF
 
+                    resultadostef.Comprovantes = New List(Of ComprovanteTEF)
+
+                    resultadostef.Comprovantes.Add(New ComprovanteTEF With
+                                                   {
+                                                   .MensagemFormatada = "Via Cliente:" & Chr(13) & Chr(10) & resultadoVenda.ComprovanteCliente,
+                                                   .Mensagem = New String() {"Via Cliente:" & Chr(13) & Chr(10) & resultadoVenda.ComprovanteCliente},
+                                                   .TipoVia = TipoViaComprovanteTEF.ViaCliente
+                                                   })
+
                     If Config.ConfiguracaoTefDll.NumeroVias > 1 Then
-
-                        resultadostef.Comprovantes = New List(Of ComprovanteTEF)
-
-                        resultadostef.Comprovantes.Add(New ComprovanteTEF With
-                                                       {
-                                                       .MensagemFormatada = "Via Cliente:" & Chr(13) & Chr(10) & resultadoVenda.ComprovanteCliente,
-                                                       .Mensagem = New String() {"Via Cliente:" & Chr(13) & Chr(10) & resultadoVenda.ComprovanteCliente},
-                                                       .TipoVia = TipoViaComprovanteTEF.ViaCliente
-                                                       })
 
                         resultadostef.Comprovantes.Add(New ComprovanteTEF With
                                                       {
@@ -357,6 +360,7 @@ Partial Public Module FuncoesDados
             ' Left at zero after the list is shown, so the next value prompt starts from the full
             ' total unless a new payment is stored first.
             totalTefDll = 0
+            Return True
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
