@@ -413,9 +413,10 @@ Partial Public Module FuncoesDados
         Dim Retorno As Boolean = False
 
         Try
-            Dim Frm As New FRM_Cadastro_ClientesEnderecos(codigoCliente, codigoLojaCliente)
+            Using Frm As New FRM_Cadastro_ClientesEnderecos(codigoCliente, codigoLojaCliente)
 
-            Frm.ShowDialog()
+                Frm.ShowDialog()
+            End Using
 
 
         Catch ex As Exception
