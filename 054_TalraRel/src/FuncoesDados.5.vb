@@ -218,7 +218,7 @@ Partial Module FuncoesDados
                                                           CStr(Dr.Tables(0).Rows(Controle).Item("Preço Venda")),
                                                           CStr(Dr.Tables(0).Rows(Controle).Item("Novo Preço")),
                                                           Config.TemWEB) Then
-                        Return True
+                        Return False
                     End If
 
                     ' Clearing the new price and its date means the row no longer matches the
@@ -229,7 +229,7 @@ Partial Module FuncoesDados
                                                  "[Atualizacao Preço] = NULL, " &
                                                  "[Novo Preço] = NULL " &
                                                  "WHERE [Código Produto] = " & crtNumero(CStr(Dr.Tables(0).Rows(Controle).Item("Código Produto"))) & " AND [Loja] = " & crtNumero(CStr(Dr.Tables(0).Rows(Controle).Item("Loja"))), Config.TemWEB, True, False) Then
-                        Return True
+                        Return False
                     End If
 
                     If ((CDbl(Controle + 1) / CDbl(Dr.Tables(0).Rows.Count)) * 100) <= 100 Then
@@ -548,10 +548,11 @@ Sair:
                 ComCLS.Retorno7 = ""
                 ComCLS.Retorno8 = ""
 
-                If FRM_Busca_Cliente.carregarTela Then
+                If FRM_Busca_Cliente.carregarTela AndAlso Not IsNothing(Controle) Then
                     Controle.focus()
                 End If
 
+                FRM_Busca_Cliente.Dispose()
                 Exit Function
             End If
 
@@ -575,6 +576,7 @@ Sair:
                 ComCLS.Retorno8 = FRM_Busca_Cliente.TextoSelecionado8
 
                 TelaEscolheItem = True
+                FRM_Busca_Cliente.Dispose()
                 Exit Function
             End If
 
