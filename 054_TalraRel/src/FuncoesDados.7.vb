@@ -78,7 +78,7 @@ Partial Public Module FuncoesDados
                 If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Data/Hora")) Then FuncaoDataHora = ComTabela.Tables(0).Rows(cnt)("Data/Hora")
                 If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Contador Inteiros")) Then NumeroContadorGlobal = ComTabela.Tables(0).Rows(cnt)("Contador Inteiros")
                 If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Nome Funcionário")) Then FuncaoFuncionario = ComTabela.Tables(0).Rows(cnt)("Nome Funcionário")
-                If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Promotor")) Then FuncaoPromoto = ComTabela.Tables(0).Rows(cnt)("Promotor")
+                If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Promotor")) Then FuncaoPromoto = ComTabela.Tables(0).Rows(cnt)("Promotor") Else FuncaoPromoto = ""
                 If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Terminal")) Then
                     ' Builds "promoter/terminal", or just "terminal" when the promoter is empty.
                     ' "/comanda" is appended only when Config_Cartao_Entregar_NaMesa is set. Only
@@ -99,7 +99,7 @@ Partial Public Module FuncoesDados
                 If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Impresso")) Then
                     If ComTabela.Tables(0).Rows(cnt)("Impresso") = True Then FuncaoImgIndex = 0
                 End If
-                If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Observação")) Then FuncaoObservacao = ComTabela.Tables(0).Rows(cnt)("Observação")
+                If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Observação")) Then FuncaoObservacao = ComTabela.Tables(0).Rows(cnt)("Observação") Else FuncaoObservacao = ""
                 If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("1/3")) Then FuncaoFracao = ComTabela.Tables(0).Rows(cnt)("1/3")
                 If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Texto Botão Touch")) Then FuncaoBtTouch = ComTabela.Tables(0).Rows(cnt)("Texto Botão Touch")
                 If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Unidade")) Then FuncaoUnidade = ComTabela.Tables(0).Rows(cnt)("Unidade")
@@ -162,8 +162,8 @@ Partial Public Module FuncoesDados
                     If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Data/Hora")) Then FuncaoDataHora = ComTabela.Tables(0).Rows(cnt)("Data/Hora")
                     If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Contador Inteiros")) Then NumeroContadorGlobal = ComTabela.Tables(0).Rows(cnt)("Contador Inteiros")
                     If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Nome Funcionário")) Then FuncaoFuncionario = ComTabela.Tables(0).Rows(cnt)("Nome Funcionário")
-                    If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Promotor")) Then FuncaoPromoto = ComTabela.Tables(0).Rows(cnt)("Promotor")
-                    If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Observação")) Then FuncaoObservacao = ComTabela.Tables(0).Rows(cnt)("Observação")
+                    If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Promotor")) Then FuncaoPromoto = ComTabela.Tables(0).Rows(cnt)("Promotor") Else FuncaoPromoto = ""
+                    If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Observação")) Then FuncaoObservacao = ComTabela.Tables(0).Rows(cnt)("Observação") Else FuncaoObservacao = ""
                     If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("1/3")) Then FuncaoFracao = ComTabela.Tables(0).Rows(cnt)("1/3")
                     If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Texto Botão Touch")) Then FuncaoBtTouch = ComTabela.Tables(0).Rows(cnt)("Texto Botão Touch")
                     If Not IsDBNull(ComTabela.Tables(0).Rows(cnt)("Unidade")) Then FuncaoUnidade = ComTabela.Tables(0).Rows(cnt)("Unidade")
