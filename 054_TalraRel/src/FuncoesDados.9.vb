@@ -68,9 +68,9 @@ Partial Public Module FuncoesDados
             Try
                 Cn = New SqlClient.SqlConnection(ConexaoAtiva)
 
-                Comando = "SELECT Quantidade, Preço, [Contador Inteiros], [1/3], [Retirada Balcão], [Código Produto], ISNULL([ID_FRACAO], 0) AS [ID_FRACAO],[Valor Desconto], [Adicional]"
+                Comando = "SELECT Quantidade, Preço, [Contador Inteiros], [1/3], [Retirada Balcão], [Código Produto], ISNULL([ID_FRACAO], 0) AS [ID_FRACAO], ISNULL([Valor Desconto], 0) AS [Valor Desconto], [Adicional]"
                 If ComCLS.VerificarSocioTorcedor Then
-                    Comando = Comando & ", [descontoSocioTorcedor] "
+                    Comando = Comando & ", ISNULL([descontoSocioTorcedor], 0) AS [descontoSocioTorcedor] "
                 End If
 
                 Comando = Comando & " FROM [Movimentação] WHERE Mesa = " & Mesa & " ORDER BY [Contador Inteiros]"
@@ -132,7 +132,7 @@ Partial Public Module FuncoesDados
                                         ' no discounts, leave maiorFracao at 42, and only 42
                                         ' reaches the subtotal.
                                         If Convert.ToDouble(Convert.ToDecimal(_DRConsulta("Preço"))) > maiorFracao Then
-                                            maiorFracao = (Convert.ToDecimal(_DRConsulta("Preço")) - desconto) - (IIf(desconto > 0, 0, Convert.ToDecimal(_DRConsulta("Quantidade")) * Convert.ToDecimal(_DRConsulta("Valor Desconto"))) + descontoServico)
+                                            maiorFracao = Convert.ToDecimal(_DRConsulta("Preço"))
                                         End If
                                     End If
 
@@ -153,10 +153,11 @@ Partial Public Module FuncoesDados
                 'lancar pela ultima fração
                 ArmazenaSubtotalFuncao = Convert.ToDecimal(ArmazenaSubtotalFuncao) + maiorFracao
             Catch erro As Exception
-                ' A read failure is shown but does not stop the function. The subtotal summed so
-                ' far is kept and the later steps still run.
+                ' A read failure is shown and the function ends with False before any text box is
+                ' written.
                 KeyBloqueado(False)
                 MsgBox(erro.Message)
+                Return False
             Finally
                 Cn.Close()
             End Try
@@ -178,7 +179,7 @@ Partial Public Module FuncoesDados
                     Dim totalHomem As Boolean = False
                     ' Rows are ordered by Contador Inteiros with split rows first within a
                     ' counter. Only rows flagged Cobrar Serviço make up the service base.
-                    ProcuraServico = "SELECT Quantidade, Preço, [Contador Inteiros], [1/3], [Cobrar Consumação], [descontoSocioTorcedor], ISNULL([ID_FRACAO], 0) AS [ID_FRACAO], [Valor Desconto], [Adicional] " +
+                    ProcuraServico = "SELECT Quantidade, Preço, [Contador Inteiros], [1/3], [Cobrar Consumação], ISNULL([descontoSocioTorcedor], 0) AS [descontoSocioTorcedor], ISNULL([ID_FRACAO], 0) AS [ID_FRACAO], ISNULL([Valor Desconto], 0) AS [Valor Desconto], [Adicional] " +
                            "FROM [Movimentação] " +
                            "WHERE Mesa = " & Mesa & " AND [Cobrar Serviço] = 1 " +
                            "ORDER BY [Contador Inteiros], ISNULL([1/3], 0) DESC"
@@ -186,7 +187,7 @@ Partial Public Module FuncoesDados
                     ' is a card in Cartoes Gerados.
                     If OperacaoFRM = "Cartão" And Config.Config_Cartao_Cobrar_Consumacao Then
                         ProcuraServico = ""
-                        ProcuraServico += " SELECT A.[Quantidade], A.[Preço], A.[Contador Inteiros], A.[1/3], B.[Homem], A.[Cobrar Consumação], A.[descontoSocioTorcedor], A.[Código Produto], A.[Cobrar Serviço], ISNULL(A.[ID_FRACAO], 0) AS [ID_FRACAO], A.[Valor Desconto], ISNULL(A.[Adicional], 0) AS [Adicional] "
+                        ProcuraServico += " SELECT A.[Quantidade], A.[Preço], A.[Contador Inteiros], A.[1/3], B.[Homem], A.[Cobrar Consumação], ISNULL(A.[descontoSocioTorcedor], 0) AS [descontoSocioTorcedor], A.[Código Produto], A.[Cobrar Serviço], ISNULL(A.[ID_FRACAO], 0) AS [ID_FRACAO], ISNULL(A.[Valor Desconto], 0) AS [Valor Desconto], ISNULL(A.[Adicional], 0) AS [Adicional] "
                         ProcuraServico += " FROM   [Movimentação] A INNER JOIN [Cartoes Gerados] B ON A.[Mesa] = B.[Cartão] "
                         ProcuraServico += " WHERE  A.[Mesa] = " & Mesa
                         ProcuraServico += "   AND  A.[Cobrar Serviço] = 1 "
@@ -403,6 +404,7 @@ Partial Public Module FuncoesDados
                     KeyBloqueado(False)
                     MsgBox(erro.Message)
                     ComCLS.cErro.GravaLogErro(erro, Nothing, "", True)
+                    Return False
                 End Try
             End If
 
