@@ -72,6 +72,7 @@ Public Class IntegrarSocioTorcedor
 
                     'Grvando o CPF digitado na string result ...
                     result = frm_CPF_Socio_Torcedor.CPF_Socio_Torcedor
+                    frm_CPF_Socio_Torcedor.Dispose()
                     frm_CPF_Socio_Torcedor = Nothing
                 End If
 
