@@ -104,6 +104,7 @@ Public Class ItemOrcamento
     Public ReadOnly Property PercentualDesconto() As Decimal
         Get
             ' The discount is taken as a share of Subtotal: 5.00 / 30.00 × 100 ≈ 16.67.
+            If (Preco) * _Quantidade = 0 Then Return 0
             Return CDec(((ValorDesconto) / ((Preco) * _Quantidade)) * 100)
         End Get
     End Property
