@@ -67,7 +67,7 @@ Public Class MovimentoUtil
                     If number Mod 10 = 0 Then
                         ' The index maps 20 to "vinte" and 90 to "noventa" (90 \ 10 - 2 = 7).
                         ' For example, 47 gives "quarenta e sete ".
-                        Return dez(number \ 10 - 2)
+                        Return dez(number \ 10 - 2) & " "
                     Else
                         Return dez(number \ 10 - 2) & " e " & NumeroToExtenso(number Mod 10)
                     End If
@@ -75,7 +75,7 @@ Public Class MovimentoUtil
                 ' Exactly 100 is "cem". From 101 to 199 the word is "cento", as in 150 giving
                 ' "cento e cinquenta".
                 Case 100 ' Cem
-                    Return "cem"
+                    Return "cem "
 
                 Case 101 To 999 ' Centenas
                     Dim cen = New String() {"cento", "duzentos", "trezentos", "quatrocentos", "quinhentos", "seiscentos", "setecentos", "oitocentos", "novecentos"}
@@ -117,7 +117,7 @@ Public Class MovimentoUtil
                 Case 2000000 To 999999999
                     milhares = number Mod 1000000
                     If milhares = 0 Then
-                        Return NumeroToExtenso(number \ 1000000) & " milhões"
+                        Return NumeroToExtenso(number \ 1000000) & "milhões"
                     ElseIf milhares <= 100 Then
                         Return NumeroToExtenso(number \ 1000000) & "milhões e " & NumeroToExtenso(number Mod 1000000)
                     Else
