@@ -244,6 +244,7 @@ Public Class Orcamento
         Catch ex As Exception
 
             FuncoesDados.ComCLS.cErro.GravaLogErro(ex, Me)
+            Return orcamento
 
         End Try
 
