@@ -140,7 +140,7 @@ Public Class PagamentoPedido
 
         Select Case pagamento.FormaPagamento
             Case TiposFormaPagamento.Assinada
-                Return "DINHEIRO"
+                Return "ASSINADA"
             Case TiposFormaPagamento.Cartao
                 Return pagamento.TipoCartao
             Case TiposFormaPagamento.Cheque
