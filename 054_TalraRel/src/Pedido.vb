@@ -658,7 +658,9 @@ Public Class Pedido
                 novoPedido.Consignado = dr.Item("CONSIGNADO")
             End If
 
-            novoPedido.DataRetornoPrevisto = Convert.ToDateTime(dr.Item("DT_RETORNO_PREVISTO"))
+            If Not IsDBNull(dr.Item("DT_RETORNO_PREVISTO")) Then
+                novoPedido.DataRetornoPrevisto = Convert.ToDateTime(dr.Item("DT_RETORNO_PREVISTO"))
+            End If
 
             If Not IsDBNull(dr.Item("DT_RETORNO_PREVISTO")) Then
                 novoPedido.DataRetorno = Convert.ToDateTime(dr.Item("DT_RETORNO_PREVISTO"))
@@ -706,7 +708,7 @@ Public Class Pedido
             '=========================== Recupera itens de pedido ==========================
             sql = New StringBuilder
             sql.Append(" Execute [PEDIDO_ITEM_Listar]")
-            sql.Append(" @ID_PEDIDO = " & Formata_Texto_Dados(codigoPedido.ToString) & ",")
+            sql.Append(" @ID_PEDIDO = " & Formata_Texto_Dados(novoPedido.CodigoPedido.ToString) & ",")
             sql.Append(" @ID_LOJA = " & Formata_Texto_Dados(codigoLoja.ToString))
 
             ' These optional parameters are sent only when requested, so the procedure
@@ -788,7 +790,7 @@ Public Class Pedido
             '================================= Recupera pagamentos ==================================
             sql = New StringBuilder
             sql.Append(" Execute [PEDIDO_PAGAMENTO_Listar]")
-            sql.Append(" @ID_PEDIDO = " & Formata_Texto_Dados(codigoPedido.ToString) & ",")
+            sql.Append(" @ID_PEDIDO = " & Formata_Texto_Dados(novoPedido.CodigoPedido.ToString) & ",")
             sql.Append(" @ID_LOJA = " & Formata_Texto_Dados(codigoLoja.ToString))
 
             tabelaPagamentos = ComCLS.CarregaDropGrid(Config.ConexaoDados, sql.ToString.Trim, "")
@@ -814,7 +816,7 @@ Public Class Pedido
             '============================= Recupera notas fiscais emitidas ============================
             sql = New StringBuilder
             sql.Append(" Execute [PEDIDO_NF_Listar]")
-            sql.Append(" @ID_PEDIDO = " & Formata_Texto_Dados(codigoPedido.ToString) & ",")
+            sql.Append(" @ID_PEDIDO = " & Formata_Texto_Dados(novoPedido.CodigoPedido.ToString) & ",")
             sql.Append(" @ID_LOJA = " & Formata_Texto_Dados(codigoLoja.ToString))
 
             tabelaNotasFiscais = ComCLS.CarregaDropGrid(Config.ConexaoDados, sql.ToString.Trim, "")
@@ -838,7 +840,7 @@ Public Class Pedido
             '=============================== Recupera histórico de pedidos ==========================
             sql = New StringBuilder
             sql.Append(" Execute [PEDIDO_HISTORICO_Listar]")
-            sql.Append(" @ID_PEDIDO = " & Formata_Texto_Dados(codigoPedido.ToString) & ",")
+            sql.Append(" @ID_PEDIDO = " & Formata_Texto_Dados(novoPedido.CodigoPedido.ToString) & ",")
             sql.Append(" @ID_LOJA = " & Formata_Texto_Dados(codigoLoja.ToString))
 
             tabelaHistorico = ComCLS.CarregaDropGrid(Config.ConexaoDados, sql.ToString.Trim, "")
@@ -962,7 +964,7 @@ Public Class Pedido
     Public Shared Function CancelarPedido(ByVal pedido As Pedido, ByVal pdv As Boolean) As Boolean
         Dim processado As Boolean = True
         ' Kept as text because it is passed as a string argument to ContaCorrenteInsert. It
-        ' starts at the text of a zero Decimal in case the balance lookup fails.
+        ' starts at the text of a zero Decimal until the balance is read.
         Dim saldoAtual As String = CType(0, Decimal).ToString
         Dim cupom As Int32 = 0
 
@@ -987,7 +989,7 @@ Public Class Pedido
                 End If
 
                 '============================= Seleciona opção de onde será retirado o dinheiro =========
-                Dim frmVendasCanc As FRM_Cancelamento_Vendas = New FRM_Cancelamento_Vendas
+                Using frmVendasCanc As FRM_Cancelamento_Vendas = New FRM_Cancelamento_Vendas
                 ' Modal. The choice is read only after the dialog closes, and
                 ' TipoCancelamento.Nenhum stops the cancellation.
                 frmVendasCanc.ShowDialog()
@@ -1005,6 +1007,7 @@ Public Class Pedido
 
                         If Not ComCLS.ProcuraCampoBD1("Saldo Atual", Config.ConexaoDados, cmdDB1) Then
                             processado = False
+                            Exit Try
                         Else
                             ' The balance read here is passed to ContaCorrenteInsert together
                             ' with the order total.
@@ -1051,6 +1054,7 @@ Public Class Pedido
                             End If
                         End If
                 End Select
+                End Using
 
                 '========================== Atualiza estoque e status do pedido =========================
                 If processado Then
@@ -1193,7 +1197,7 @@ Public Class Pedido
                     If Not contaCompensada Then ' Se a conta não foi compensada, corrige os valores
                         cmdDB1 = "UPDATE [RECEBIMENTOS] SET "
                         cmdDB1 &= "  [VALOR TOTAL] = [VALOR TOTAL] - " & Formata_Numerico_Dados(CType(pagamento.Valor, String))
-                        cmdDB1 &= ", [VALOR LÍQUIDO] = [VALOR TOTAL] - ([VALOR TOTAL] * ([TAXA] / 100))"
+                        cmdDB1 &= ", [VALOR LÍQUIDO] = ([VALOR TOTAL] - " & Formata_Numerico_Dados(CType(pagamento.Valor, String)) & ") - (([VALOR TOTAL] - " & Formata_Numerico_Dados(CType(pagamento.Valor, String)) & ") * ([TAXA] / 100))"
                         cmdDB1 &= "  WHERE [Nº Caixa] = " & Formata_Numerico_Dados(CType(pedido.NumeroCaixa, String))
                         cmdDB1 &= "    AND [Nº Fechamento] = " & Formata_Numerico_Dados(CType(pedido.NumeroFechamento, String))
                         cmdDB1 &= "    AND [Tipo Pagamento] = " & Formata_Texto_Dados(tipo)
@@ -1360,7 +1364,7 @@ Public Class Pedido
         End Select
 
         If encerrado Then
-            AtualizaStatusPedido(pedido, StatusPedido.Encerrado, Nothing)
+            encerrado = AtualizaStatusPedido(pedido, StatusPedido.Encerrado, Nothing)
         End If
 
         Return encerrado
