@@ -601,7 +601,7 @@ Public Class PedidoFuncoesFiscais
         Dim resultado As DataTable = ComCLS.CarregaDropGrid(Config.ConexaoDados, consulta, "", False)
         Dim naturezaOperacao As String = String.Empty
 
-        If Not resultado Is Nothing And resultado.Rows.Count > 0 Then
+        If Not resultado Is Nothing AndAlso resultado.Rows.Count > 0 Then
             naturezaOperacao = resultado.Rows(0)("NATUREZA_OPERACAO")
         End If
 
@@ -635,7 +635,7 @@ Public Class PedidoFuncoesFiscais
 
             dt = ComCLS.CarregaDropGrid(Config.ConexaoDados, sqlCliente, "", False)
 
-            If dt Is Nothing Or dt.Rows.Count = 0 Then
+            If dt Is Nothing OrElse dt.Rows.Count = 0 Then
                 MsgBox("Cliente não encontrado!", vbInformation, Config.paf_nome)
                 Return False
             End If
@@ -1137,8 +1137,8 @@ Public Class PedidoFuncoesFiscais
 
                     End If
 
-                    ' Text arguments have their single quotes doubled. The last four go unquoted
-                    ' and must be numeric.
+                    ' Text arguments have their single quotes doubled. The store code and the last
+                    ' two go unquoted and must be numeric.
                     sqlCliente = "Execute NFe_InserirClienteZero "
                     sqlCliente &= "  '" & pedido.NomeCliente.Trim.Replace("'", "''") & "'"
                     sqlCliente &= ", '" & pedido.Logradouro.Trim.Replace("'", "''") & "'"
@@ -1153,7 +1153,7 @@ Public Class PedidoFuncoesFiscais
                     sqlCliente &= ",  " & ComCLS.ConfigLojaPadrao & ""
                     sqlCliente &= ", '" & cnpjEstremi.Trim.Replace("'", "''") & "'"
                     sqlCliente &= ", '" & inscricaoEstremi.Trim.Replace("'", "''") & "'"
-                    sqlCliente &= ",  " & numeroEstremi.Trim & ""
+                    sqlCliente &= ", '" & numeroEstremi.Trim.Replace("'", "''") & "'"
                     sqlCliente &= ",  " & codMunicipio.ToString & ""
                     sqlCliente &= ",  " & siglaEstadoCodigoIBGE.ToString & ""
 
@@ -1171,7 +1171,7 @@ Public Class PedidoFuncoesFiscais
 
             dt = ComCLS.CarregaDropGrid(Config.ConexaoDados, sqlCliente, "", False)
 
-            If dt Is Nothing Or dt.Rows.Count = 0 Then
+            If dt Is Nothing OrElse dt.Rows.Count = 0 Then
                 MsgBox("Cliente não encontrado!", vbInformation, Config.paf_nome)
                 Return False
             End If
@@ -1323,7 +1323,9 @@ Public Class PedidoFuncoesFiscais
                 nfeConcluido = GravarNF(pedido, Long.Parse(ComCLS.Retorno1), CType(notaDevolucaoRetornoComodato, TipoNota))
             End If
 
-            ' These status updates run whether or not the note was emitted. A return type other
+            If Not nfeConcluido Then Return False
+
+            ' These status updates run only when the note was emitted. A return type other
             ' than 6 sets the whole order to status 11; type 6 only flags the order's type 2 rows.
             If Not notaDevolucaoRetornoComodato = 6 Then
                 Dim sqlAtualizaStatusPedido As Object
@@ -1483,7 +1485,7 @@ Public Class PedidoFuncoesFiscais
 
             Dim dt As DataTable = ComCLS.CarregaDropGrid(Config.ConexaoDados, sql, "", False)
 
-            If dt Is Nothing Or dt.Rows.Count = 0 Then
+            If dt Is Nothing OrElse dt.Rows.Count = 0 Then
                 MsgBox("Cliente não encontrado!", vbInformation, Config.paf_nome)
                 Return False
             End If
@@ -1644,6 +1646,8 @@ Public Class PedidoFuncoesFiscais
             End If
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Nothing, "", False)
+
+            concluido = False
 
         End Try
 
