@@ -16,6 +16,7 @@ Public Class frmSenhaVirtual
 
   Dim senhas(255) As String
   Dim ok As Boolean = False
+  Dim fechando As Boolean = False
 
   Public Function getSenhas() As String()
     Return senhas
@@ -55,7 +56,7 @@ Public Class frmSenhaVirtual
       MsgBox(ex.Message)
 
     Finally
-      tmrOk.Enabled = True
+      If Not fechando Then tmrOk.Enabled = True
     End Try
 
   End Sub
@@ -71,6 +72,7 @@ Public Class frmSenhaVirtual
   End Sub
 
   Private Sub frmSenhaVirtual_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    fechando = True
     tmrOk.Enabled = False
   End Sub
 
