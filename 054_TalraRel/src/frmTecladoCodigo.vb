@@ -102,6 +102,7 @@ Public Class frmTecladoCodigo
         For Each s As String In frmT.getSenhas
           senha &= s & ","
         Next
+        frmT.Dispose()
 
         ' 0 is passed for the fingerprint argument, so this path never uses the reader.
         If sistemaAbertura(tela,
@@ -125,6 +126,7 @@ Public Class frmTecladoCodigo
           Exit Sub
         End If
       Else
+        frmT.Dispose()
         Util.Formulario.dorme(350)
 
         teclado.setOk(False)
@@ -136,6 +138,9 @@ Public Class frmTecladoCodigo
 
     Catch ex As Exception
       MsgBox(ex.Message)
+      teclado.setOk(False)
+      teclado.setCodigo("")
+      Me.Show()
     End Try
   End Sub
 
