@@ -370,6 +370,7 @@ Partial Public Class FRM_RelatorioComprasProdutosMensal
 
         ' A failed load ends the method here, so the empty-result message below is not shown.
         If CarregaGridTotalLocal(ConexaoFuncoesDados, Me.GridControl2, SQL, Config.TemWEB) = False Then
+            lblAguarde.Visible = False
             Cursor = Cursors.Default
             Exit Function
         End If
