@@ -249,9 +249,9 @@ Partial Public Class FRM_Vendas_Entrega_Pagamento
                     Case "CARTAO"
                         Me.cbFormaPgto.SelectedIndex = 3
                     Case "CORTESIA"
-                        Me.cbFormaPgto.SelectedIndex = 4
+                        Me.cbFormaPgto.SelectedIndex = If(Me.BloquearAssinada, 0, 4)
                     Case "ASSINADA"
-                        Me.cbFormaPgto.SelectedIndex = 5
+                        Me.cbFormaPgto.SelectedIndex = If(Me.BloquearAssinada, 0, 5)
                     Case Else
                         Me.cbFormaPgto.SelectedIndex = 0
                 End Select
@@ -405,10 +405,10 @@ Partial Public Class FRM_Vendas_Entrega_Pagamento
                 Me.btnBalcao.Appearance.BackColor = Color.FromArgb(0, 78, 152)
                 Me.btnBalcao.Appearance.BackColor2 = Color.FromArgb(65, 105, 225)
 
-                ' Leaving counter pickup adds the delivery fee back. The original value is reset
-                ' so that a later discount starts from the new total.
+                ' Leaving counter pickup adds the delivery fee back. The original value gets the
+                ' same change so that a later discount still replaces the earlier one.
                 ValorPedido = CDblMister(ValorPedido) + CDblMister(Me.TaxaEntrega)
-                ValorPedidoOriginal = ValorPedido
+                ValorPedidoOriginal = CDblMister(ValorPedidoOriginal) + CDblMister(Me.TaxaEntrega)
 
             Else
 
@@ -418,7 +418,7 @@ Partial Public Class FRM_Vendas_Entrega_Pagamento
 
                 ' Switching to counter pickup removes the delivery fee from the order value.
                 ValorPedido = CDblMister(ValorPedido) - CDblMister(Me.TaxaEntrega)
-                ValorPedidoOriginal = ValorPedido
+                ValorPedidoOriginal = CDblMister(ValorPedidoOriginal) - CDblMister(Me.TaxaEntrega)
 
             End If
 
