@@ -51,7 +51,7 @@ Module mInicio
 
         ' Upper-cased so the mode comparison ignores case.
         strNomeExe = Arg(1).ToUpper
-        strAppNotificacao = strNomeExe.Trim(New Char() {New String("/-")})
+        strAppNotificacao = strNomeExe.Trim(New Char() {"/"c, "-"c})
 
         Select Case strAppNotificacao
             ' InStr returns 0 when the executable path is not under the PDV folder, so a PDV
@@ -82,7 +82,7 @@ Module mInicio
             If Trim(arqCaminho) <> "" Then
                 ' A False result from tranca is treated as another copy already running.
                 If Not Util.File.tranca(arqCaminho, 0) Then
-                    MsgBox("O aplicativo Pririro " & Nome & " já está em execução. Verifique.", MsgBoxStyle.Information, Config.paf_nome)
+                    MsgBox("O aplicativo Pririro " & Config.NomeApp & " já está em execução. Verifique.", MsgBoxStyle.Information, Config.paf_nome)
                     End
                 End If
             End If
