@@ -441,7 +441,18 @@ Partial Public Class FRM_Abertura_Principal
             Me.Show()
             Timer1.Enabled = True
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            If OriginalWEB IsNot Nothing Then
+                UsarCLS.TemWEB = OriginalWEB
+            End If
+            If Password Then
+                UsarCLS.ConfigUsuarioNome = Nome
+                UsarCLS.ConfigUsuarioCodigo = Codigo
+            End If
+            If Not Me.Visible Then
+                Me.Show()
+                Timer1.Enabled = True
+            End If
         End Try
         Return bRetorno
     End Function
