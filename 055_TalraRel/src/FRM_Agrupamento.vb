@@ -280,7 +280,7 @@ Partial Class FRM_Agrupamento
         Try
             ' Setting the result before Exit Function is what makes an empty list return True.
             If Me.ListaCartoesAgrupados.Items.Count = 0 Then
-                Adicionou = True
+                Localiza_Item_Lista = True
                 Exit Function
             End If
             UsarCLS.RotinaErro = "Seleciona_Item_ListView2"
