@@ -26,17 +26,17 @@ Public Class FRM_Ajuste_Preco_Produto
 
             '--------------------
             If PreencheComboBox(Me.cbGrupo, "SELECT DISTINCT(DESCRIÇÃO) AS GRUPO FROM [GRUPO SUBGRUPO] WHERE GRUPO = 'GRUPO' ORDER BY DESCRIÇÃO", "GRUPO", "") = False Then
-                PageLoad = True
+                PageLoad = False
                 Exit Function
             End If
             '--------------------
             If PreencheComboBox(Me.cbSubgrupo, "SELECT DISTINCT(DESCRIÇÃO) AS SUBGRUPO FROM [GRUPO SUBGRUPO] WHERE GRUPO = 'SUBGRUPO' ORDER BY DESCRIÇÃO", "SUBGRUPO", "") = False Then
-                PageLoad = True
+                PageLoad = False
                 Exit Function
             End If
             '--------------------
             If PreencheComboBox(Me.cbFornecedor, "SELECT DISTINCT([NOME FORNECEDOR]) AS FORNECEDOR FROM [FORNECEDORES] ORDER BY [NOME FORNECEDOR]", "FORNECEDOR", "") = False Then
-                PageLoad = True
+                PageLoad = False
                 Exit Function
             End If
 
