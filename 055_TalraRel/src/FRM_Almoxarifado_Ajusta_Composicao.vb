@@ -201,7 +201,7 @@ Public Class FRM_Almoxarifado_Ajusta_Composicao
                     crtTexto(GridView1.GetRowCellDisplayText(Indice, "Guid"))
 
                 ' Executa a Instrução no SQL
-                If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, Texto, UsarCLS.TemWEB) = False Then
+                If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDadosLocal, Texto, False) = False Then
                     Finaliza = False
                     Exit Function
                 End If
