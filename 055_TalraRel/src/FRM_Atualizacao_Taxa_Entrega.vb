@@ -439,7 +439,7 @@ Public Class FRM_Atualizacao_Taxa_Entrega
 
             ' Uses the grid's displayed text for bairro and both fees. Single quotes in the bairro
             ' are doubled so the SQL literal stays intact.
-            For I = 0 To GridView2.RowCount - 1
+            For I = 0 To GridView2.DataRowCount - 1
 
                 '------------------------------------------------------------------------------------------------------------------------------
                 'Monta Update da Taxa na Tabela CEP
@@ -472,7 +472,7 @@ Public Class FRM_Atualizacao_Taxa_Entrega
                     '------------------------------------------
                     'Monta filtro dos clientes nao atualizados 
                     '------------------------------------------
-                    StrFiltroNaoAtualizados = StrFiltroNaoAtualizados & "([Bairro] <> '" & Replace(GridView2.GetRowCellDisplayText(I, "Bairro"), "'", "''") & "' AND [Taxa Entrega] <> " & Formata_Numerico_Dados(GridView2.GetRowCellDisplayText(I, "Taxa de Entrega Atual")) & " AND [Atualizado] = 0) AND "
+                    StrFiltroNaoAtualizados = StrFiltroNaoAtualizados & "(([Bairro] <> '" & Replace(GridView2.GetRowCellDisplayText(I, "Bairro"), "'", "''") & "' OR [Taxa Entrega] <> " & Formata_Numerico_Dados(GridView2.GetRowCellDisplayText(I, "Taxa de Entrega Atual")) & ") AND [Atualizado] = 0) AND "
 
                 Else
 
@@ -603,7 +603,7 @@ Public Class FRM_Atualizacao_Taxa_Entrega
             '------------------------------------------------
             'Percorre as linhas para confirmar a edicao
             '------------------------------------------------
-            For I = 0 To GridView2.RowCount - 1
+            For I = 0 To GridView2.DataRowCount - 1
 
                 ' Moving the focus through every row makes the grid commit any cell still being
                 ' edited. Without this, the values read next through GetRowCellDisplayText could
@@ -651,7 +651,7 @@ Public Class FRM_Atualizacao_Taxa_Entrega
 
             Dim I As Integer
 
-            For I = 0 To GridView2.RowCount - 1
+            For I = 0 To GridView2.DataRowCount - 1
 
                 ' Compares the displayed text (format n2), so the check sees the same two-decimal
                 ' value that will be written. A blank cell makes CDbl throw, and the catch returns
@@ -703,7 +703,7 @@ Public Class FRM_Atualizacao_Taxa_Entrega
 
             Dim I As Integer
 
-            For I = 0 To GridView2.RowCount - 1
+            For I = 0 To GridView2.DataRowCount - 1
 
                 ' Any negative new fee blocks the update with no option to continue. Preset cuts
                 ' can produce one: 1,50 - 2,00 = -0,50.
@@ -877,7 +877,7 @@ Public Class FRM_Atualizacao_Taxa_Entrega
             '------------------------------------------                            
             'Aplica o ajuste na nova taxa de cada bairro   
             '------------------------------------------
-            For I = 0 To GridView2.RowCount - 1
+            For I = 0 To GridView2.DataRowCount - 1
                 If Soma Then
                     GridView2.SetRowCellValue(I, "Nova Taxa de Entrega", CDbl(GridView2.GetRowCellDisplayText(I, "Taxa de Entrega Atual")) + CDbl(Taxa))
                 Else
