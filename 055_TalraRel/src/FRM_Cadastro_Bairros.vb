@@ -50,7 +50,7 @@ Public Class FRM_Cadastro_Bairros
         UsarCLS.RotinaErro = "PageLoad1"
         Try
 
-            UsarCLS.FormularioProgramaErro = "Cadastro de Motivos de Cancelamento"
+            UsarCLS.FormularioProgramaErro = "Cadastro de Bairros"
             UsarCLS.ExeProgramaErro = "Mister Chef Principal"
 
             'Esvazia Campos
