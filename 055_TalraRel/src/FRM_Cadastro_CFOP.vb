@@ -219,6 +219,7 @@ Public Class FRM_Cadastro_CFOP
                 Dim i As Integer
                 For i = 0 To Me.GridView2.RowCount - 1 Step 1
                     If GridView2.GetRowCellDisplayText(i, "Código CFOP") = txtCodigo.Text Then
+                        Row = i
                         GridView2.FocusedRowHandle = i
                         Exit For
                     End If
