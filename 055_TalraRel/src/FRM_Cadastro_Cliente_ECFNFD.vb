@@ -414,11 +414,12 @@ Public Class FRM_Cadastro_Cliente_ECFNFD
                 ClientePadraoECF = False
             Else : Exit Function
             End If
-            ' The customer record is written only when getPed is true. NewCliente chooses insert
-            ' over update, and a failed write keeps the screen open.
-            If FuncoesDados.getPed() Then
+            ' The customer record is written only when getPed is true and not on the default-consumer
+            ' path. NewCliente chooses insert over update, and a failed write keeps the screen open.
+            If verifica And FuncoesDados.getPed() Then
                 If NewCliente Then
                     If Not ClienteInsertAtualiza() Then Exit Function
+                    NewCliente = False
                 Else
                     If Not ClienteUpdateAtualiza(ModuloClienteCodigo, ModuloClienteLoja) Then Exit Function
                 End If
