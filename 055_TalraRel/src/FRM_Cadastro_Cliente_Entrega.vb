@@ -229,7 +229,11 @@ Public Class FRM_Cadastro_Cliente_Entrega
 
             Else
 
-                AtualizarCliente()
+                If AtualizarCliente() = False Then
+                    Return False
+                End If
+
+                UsarCLS.Retorno1 = txtCodigo.Text
 
             End If
 
@@ -424,6 +428,7 @@ Public Class FRM_Cadastro_Cliente_Entrega
         Try
             'Controla foco inicial para entrada dos dados
             If EnderecoFaltaArz Then
+                EnderecoFaltaArz = False
                 If txtEndereco.Enabled = False Then
                     'Entrega com CEP e Logradouro obrigatorios
                     FuncoesDados.LimpaeFoco(txtCEP)
