@@ -489,32 +489,32 @@ Public Class FRM_Visualiza_Cupons_Geral
                     Do While drCarreg.Read
                         drE = dtE.NewRow
 
-                        If Not IsDBNull(drCaixa("Pedido")) Then
-                            drE("Pedido") = drCaixa("Pedido")
+                        If Not IsDBNull(drCarreg("Pedido")) Then
+                            drE("Pedido") = drCarreg("Pedido")
                         End If
 
-                        If Not IsDBNull(drCaixa("Telefone")) Then
-                            drE("Telefone") = drCaixa("Telefone")
+                        If Not IsDBNull(drCarreg("Telefone")) Then
+                            drE("Telefone") = drCarreg("Telefone")
                         End If
 
-                        If Not IsDBNull(drCaixa("Nome Cliente")) Then
-                            drE("Nome Cliente") = drCaixa("Nome Cliente")
+                        If Not IsDBNull(drCarreg("Nome Cliente")) Then
+                            drE("Nome Cliente") = drCarreg("Nome Cliente")
                         End If
 
-                        If Not IsDBNull(drCaixa("Endereço")) Then
-                            drE("Endereço") = drCaixa("Endereço")
+                        If Not IsDBNull(drCarreg("Endereço")) Then
+                            drE("Endereço") = drCarreg("Endereço")
                         End If
 
-                        If Not IsDBNull(drCaixa("Operador")) Then
-                            drE("Operador") = drCaixa("Operador")
+                        If Not IsDBNull(drCarreg("Operador Venda")) Then
+                            drE("Operador") = drCarreg("Operador Venda")
                         End If
 
-                        If Not IsDBNull(drCaixa("Entregador")) Then
-                            drE("Entregador") = drCaixa("Entregador")
+                        If Not IsDBNull(drCarreg("Entregador")) Then
+                            drE("Entregador") = drCarreg("Entregador")
                         End If
 
-                        If Not IsDBNull(drCaixa("Status")) Then
-                            drE("Status") = drCaixa("Status")
+                        If Not IsDBNull(drCarreg("Status")) Then
+                            drE("Status") = drCarreg("Status")
                         End If
 
                         dtE.Rows.Add(drE)
