@@ -102,6 +102,37 @@ Public Class VisualizaTests
         Assert.Equal(soma, CDec(faturamento))
     End Sub
 
+    ' With the ticket average counted by product, a sector's guests are the flagged products'
+    ' quantities, each counted once though its lines are split by [Gravar em Moviment]
+    <Fact>
+    Public Sub ResumoContaAsPessoasUmaVez()
+        Ambiente.Consulta("INSERT INTO [Caixas em Uso] ([Nome Caixa], [Numero Caixa], [Loja], [Data Caixa]) VALUES ('localhost', 929, 1, GETDATE())")
+        Ambiente.Consulta("INSERT INTO [Produto Local] ([Código Produto], [Nome Produto], [Preço], [Quantidade], [Nº Caixa], [Loja], [Composição], [Setor], [Gravar em Moviment]) VALUES (999001, 'TESTE PESSOAS', 10, 2, 7, 1, 0, 'TESTEPESSOAS', 0), (999001, 'TESTE PESSOAS', 10, 3, 7, 1, 0, 'TESTEPESSOAS', 1)")
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Loja], [Código Produto], [Contabilizar_Ticket_medio]) VALUES (1, 999001, 1)")
+        Config.Config_Controle_Contabilizar_Ticket_Medio_Produto = True
+        Dim pessoas As Object = Nothing
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_Visualiza_Resumo)(Sub() TelaVisualizaResumo(False),
+                Sub(t)
+                    Dim grade = CType(Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                    Dim ate = Date.Now.AddSeconds(20)
+                    While grade.DataRowCount = 0 AndAlso Date.Now < ate
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(50)
+                    End While
+                    For i = 0 To grade.DataRowCount - 1
+                        If Convert.ToString(grade.GetRowCellValue(i, "Setor")) = "TESTEPESSOAS" Then pessoas = grade.GetRowCellValue(i, "Pessoas")
+                    Next
+                End Sub)
+            Assert.True(pessoas IsNot Nothing, String.Join(" / ", mensagens))
+        Finally
+            Config.Config_Controle_Contabilizar_Ticket_Medio_Produto = False
+            Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] = 999001 AND [Loja] = 1")
+        End Try
+        Dim caixas = CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [Caixas em Uso] WHERE UPPER([Nome Caixa]) = 'LOCALHOST'").Rows(0)(0))
+        Assert.Equal(5D * caixas, CDec(pessoas))
+    End Sub
+
     Private Shared Function Membro(ByVal o As Object, ByVal nome As String) As Object
         Return o.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
     End Function
