@@ -409,7 +409,8 @@ SegueSuaVidaNormal:
             CarregaProduto(txtSubgrupoSelect.Text)
             ArmazenaID_Fracao = 0
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            CancelaTudo(False, False)
         End Try
     End Sub
 
