@@ -51,6 +51,23 @@ Public Class FuncoesRedeTests
         Assert.Equal("84,00", total)
     End Sub
 
+    ' Function 037: subtracting more than the total is refused with a warning, and the total stays
+    <Fact>
+    Public Sub CalculadoraRecusaSubtracaoMaiorQueTotal()
+        Dim total As String = ""
+        Dim mensagens = Tela.Abre(Of Frm_Calculadora)(Sub() FuncoesDados.AbreTelaCalculadora(),
+            Sub(t)
+                Dim entrada = CType(Tela.Membro(t, "txtInputDado"), Control)
+                For Each passo In {("12", Keys.Add), ("30", Keys.Subtract)}
+                    entrada.Text = passo.Item1
+                    t.PressionaTecla(passo.Item2)
+                Next
+                total = CType(Tela.Membro(t, "txtTotal"), Control).Text
+            End Sub)
+        Assert.Equal("12,00", total)
+        Assert.Contains("Valor superior ao do total...", mensagens)
+    End Sub
+
     ' Function 060: the TEF's VPN client is started from where the settings leave it (here the
     ' code's own default, a path with spaces)
     <Fact>
