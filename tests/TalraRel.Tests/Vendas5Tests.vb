@@ -71,6 +71,25 @@ Public Class Vendas5Tests
         Assert.Equal({CDbl(Produto1), CDbl(Produto2)}, linhas.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(0))))
     End Sub
 
+    ' Laid out for an 800x600 display, the touch screen's keypad reads 7, 8, 9 from left to right
+    <Fact>
+    Public Sub BalcaoTouchTeclado800x600()
+        Tela.Pdv(Caixa)
+        ComCLS.FrmVenda = "Balcão Touch"
+        ComCLS.UsandoTouch = True
+        Dim colunas As Integer() = Nothing
+        Dim mensagens = Tela.Abre(Of Frm_Balcao_Touch)(Sub() FuncoesDados.FrmVendaScreen(Nothing),
+            Sub(t)
+                Try
+                    t.GetType().GetMethod("IniciarTela800x600", Flags).Invoke(t, Nothing)
+                    colunas = {"btnNumero7", "btnNumero8", "btnNumero9"}.Select(Function(b) CType(Membro(t, b), Control).Left).ToArray()
+                Finally
+                    t.GetType().GetField("AllowClose2", Flags).SetValue(t, True)
+                End Try
+            End Sub)
+        Assert.True(colunas IsNot Nothing AndAlso colunas(0) < colunas(1) AndAlso colunas(1) < colunas(2), String.Join(" / ", mensagens))
+    End Sub
+
     ' A table whose item earned two happy-hour bonus items (ItensHappyHour): entering
     ' the table shows them (FRM_SelecionarHappyHour), and OK delivers both on the table, which
     ' leaves none to deliver
