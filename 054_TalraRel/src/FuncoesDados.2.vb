@@ -453,10 +453,11 @@ RetornaRetornoCampo2:
                 ' decimals are cut rather than rounded: "1,239" with Decimais 2 gives
                 ' "1,23000000000" and then "1,23", not "1,24".
                 Str = FormatNumber(Preco, 11)
-                ' Removes 11 - Decimais characters from the end. For "12,5" with Decimais 2, 9
+                ' Removes 11 - Decimais characters from the end, plus the separator when Decimais
+                ' is 0. For "12,5" with Decimais 2, 9
                 ' characters go and "12,50" remains. A Decimais above 11 asks for more than the
                 ' string holds, and Mid then returns the whole string.
-                Str = Mid(Str, 1, Str.Length - (11 - Decimais))
+                Str = Mid(Str, 1, Str.Length - (11 - Decimais) - If(Decimais = 0, 1, 0))
             Else
                 Str = "0,00"
             End If
