@@ -270,6 +270,7 @@ Partial Public Module FuncoesDados
             End If
             If Not ComCLS.ChecaDireitoAcesso("CADASTRO DE CARTÕES DE CRÉDITO", Config.ConfigUsuarioCodigo, "", CStr(0), CStr(0), CStr(0), CStr(1)) Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If Not ValorTemOriginalWEB() Then
@@ -371,6 +372,7 @@ Partial Public Module FuncoesDados
             End If
             If Not ComCLS.ChecaDireitoAcesso("RELATÓRIOS DESCRITIVOS", Config.ConfigUsuarioCodigo, "", CStr(0), CStr(0), CStr(0), CStr(1)) Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If Not ValorTemOriginalWEB() Then
@@ -476,6 +478,7 @@ Partial Public Module FuncoesDados
             ' The extra False argument is the only difference from the other screens' call.
             If Not ComCLS.acessoConfirma("CADASTRO DE DESCONTOS", Config.ConfigUsuarioCodigo, "", CStr(0), CStr(0), CStr(0), CStr(1), False) Then
                 MsgBox("Acesso negado !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If ValorTemOriginalWEB() Then
@@ -527,6 +530,7 @@ Partial Public Module FuncoesDados
             End If
             If Not ComCLS.ChecaDireitoAcesso("CADASTRO DE FORNECEDORES", Config.ConfigUsuarioCodigo, "", CStr(0), CStr(0), CStr(0), CStr(1)) Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If Not ValorTemOriginalWEB() Then
