@@ -200,6 +200,7 @@ Partial Public Module FuncoesDados
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
                 ' Exit Function returns False here, the default of the implicit Boolean return
                 ' value.
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -266,6 +267,7 @@ Partial Public Module FuncoesDados
             ' REGRA 3 - VERIFICANDO O ARRAZAMENTO DE DADOS COM O USUÁRIO ARMAZENADO LOGADO
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE FORMAS DE PAGAMENTO", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -332,6 +334,7 @@ Partial Public Module FuncoesDados
             'REGRA 3 - VERIFICANDO O ARRAZAMENTO DE DADOS COM O USUÁRIO ARMAZENADO LOGADO
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE MOTIVOS DE CANCELAMENTO", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -396,6 +399,7 @@ Partial Public Module FuncoesDados
             ' REGRA 3 - VERIFICANDO O ARRAZAMENTO DE DADOS COM O USUÁRIO ARMAZENADO LOGADO
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE LOJAS", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -463,6 +467,7 @@ Partial Public Module FuncoesDados
             ' REGRA 3 - VERIFICANDO O ARRAZAMENTO DE DADOS COM O USUÁRIO ARMAZENADO LOGADO
             If ComCLS.ChecaDireitoAcesso("ORÇAMENTO", Config.ConfigUsuarioCodigo, "", 1, 1, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -533,6 +538,7 @@ Partial Public Module FuncoesDados
             ' REGRA 3 - VERIFICANDO O ARRAZAMENTO DE DADOS COM O USUÁRIO ARMAZENADO LOGADO
             If ComCLS.ChecaDireitoAcesso("RETORNO DE CONSIGNAÇÃO", Config.ConfigUsuarioCodigo, "", 1, 1, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -594,6 +600,7 @@ Partial Public Module FuncoesDados
             ' REGRA 3 - VERIFICANDO O ARRAZAMENTO DE DADOS COM O USUÁRIO ARMAZENADO LOGADO
             If ComCLS.ChecaDireitoAcesso("RETORNO DE COMODATO", Config.ConfigUsuarioCodigo, "", 1, 1, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -655,6 +662,7 @@ Partial Public Module FuncoesDados
             ' REGRA 3 - VERIFICANDO O ARRAZAMENTO DE DADOS COM O USUÁRIO ARMAZENADO LOGADO
             If ComCLS.ChecaDireitoAcesso("FATURAR PEDIDO", Config.ConfigUsuarioCodigo, "", 1, 1, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -724,6 +732,7 @@ Partial Public Module FuncoesDados
             ' REGRA 3 - VERIFICANDO O ARRAZAMENTO DE DADOS COM O USUÁRIO ARMAZENADO LOGADO
             If ComCLS.ChecaDireitoAcesso("PEDIDO", Config.ConfigUsuarioCodigo, "", 1, 1, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -791,6 +800,7 @@ Partial Public Module FuncoesDados
             ' REGRA 3 - VERIFICANDO O ARRAZAMENTO DE DADOS COM O USUÁRIO ARMAZENADO LOGADO
             If ComCLS.ChecaDireitoAcesso("RETORNO DE COMODATO", Config.ConfigUsuarioCodigo, "", 1, 1, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
