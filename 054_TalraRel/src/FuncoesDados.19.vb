@@ -40,6 +40,7 @@ Partial Public Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("CADASTRO MIX LOJA", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 1, 1, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, ClassesDraveDex.Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -109,6 +110,7 @@ Partial Public Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("AREA LOJA", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, ClassesDraveDex.Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -170,6 +172,7 @@ Partial Public Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("MODELO LOJA", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, ClassesDraveDex.Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -236,6 +239,7 @@ Partial Public Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE OBSERVAÇÕES", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, ClassesDraveDex.Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -300,6 +304,7 @@ Partial Public Module FuncoesDados
             End If
 
             If ComCLS.acessoConfirma("CADASTRO DE PLANO DE CONTAS", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1, True) = False Then
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -372,6 +377,7 @@ Partial Public Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("VISUALIZA PRODUTOS VENDIDOS", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, ClassesDraveDex.Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -413,6 +419,7 @@ Partial Public Module FuncoesDados
             End If
 
             If ComCLS.acessoConfirma("VISUALIZA PRODUTOS VENDIDOS POR HORA", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1, True) = False Then
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -454,6 +461,7 @@ Partial Public Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("VISUALIZA PROMOTORES", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, ClassesDraveDex.Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -498,6 +506,7 @@ Partial Public Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("VISUALIZA COMISSÕES", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, ClassesDraveDex.Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -634,6 +643,7 @@ Partial Public Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("VISUALIZA CAIXAS", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, ClassesDraveDex.Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -680,6 +690,7 @@ Partial Public Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("VISUALIZA CAIXAS", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, ClassesDraveDex.Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -728,6 +739,7 @@ Partial Public Module FuncoesDados
             ' shows its own denial message below.
             If ComCLS.acessoConfirma("REIMPRESSÃO DE CAIXAS", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1, False) = False Then
                 MsgBox("Acesso negado!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, ClassesDraveDex.Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
