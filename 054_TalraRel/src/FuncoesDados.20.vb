@@ -250,6 +250,7 @@ Partial Public Module FuncoesDados
 
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE INTEGRACAO DE PEDIDOS ONLINE", Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
