@@ -109,6 +109,7 @@ Partial Public Module FuncoesDados
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
                 ' Access is denied here. The result stays False from the assignment at the top of
                 ' the function.
+                VoltaUsuarioLogado()
                 Exit Function
             Else
                 ' The current TemWEB must be saved before it is replaced by WebS.
@@ -169,6 +170,7 @@ Partial Public Module FuncoesDados
             End If
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE TIPO DE NOTA", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             Else
                 If ValorTemOriginalWEB() = False Then
@@ -222,6 +224,7 @@ Partial Public Module FuncoesDados
             End If
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE TIPO DE NOTA – CONFIGURAÇÕES", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             Else
                 If ValorTemOriginalWEB() = False Then
@@ -280,6 +283,7 @@ Partial Public Module FuncoesDados
             End If
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE REGIÕES", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             Else
                 If ValorTemOriginalWEB() = False Then
@@ -334,6 +338,7 @@ Partial Public Module FuncoesDados
             End If
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE CST", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             Else
                 If ValorTemOriginalWEB() = False Then
@@ -388,6 +393,7 @@ Partial Public Module FuncoesDados
             End If
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE CONTAS FINANCEIRAS", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             Else
                 If ValorTemOriginalWEB() = False Then
@@ -481,6 +487,7 @@ Partial Public Module FuncoesDados
             End If
             If ComCLS.ChecaDireitoAcesso("CADASTRO DE ESTOQUE AUXILIAR", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             Else
                 If ValorTemOriginalWEB() = False Then
