@@ -340,6 +340,7 @@ Partial Module FuncoesDados
             'Usuário possui acesso ?
             If Not ComCLS.ChecaDireitoAcesso("TRANSFERÊNCIA DE ESTOQUE ENTRE LOJAS", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -438,6 +439,7 @@ Partial Module FuncoesDados
             'Usuário possui acesso ?
             If Not ComCLS.ChecaDireitoAcesso("CADASTRO DE TERMINAIS x ESTOQUE", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -487,6 +489,7 @@ Partial Module FuncoesDados
             'Usuário possui acesso ?
             If Not ComCLS.ChecaDireitoAcesso("SERVIÇO DE VALETES", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -522,6 +525,7 @@ Partial Module FuncoesDados
             'Usuário possui acesso ?
             If Not ComCLS.ChecaDireitoAcesso("EMISSÃO DE ETIQUETAS DE COD. BARRAS", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
