@@ -141,6 +141,8 @@ Partial Public Module FuncoesDados
             ' When this returns False the function returns False before the store switch, and the
             ' form is never shown.
             If VerificaContaFinanceiraExiste(Config.ConexaoDados, ClasseFuncoesGerais.ConfigLoja) = False Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
                 Return retorno
             End If
 
