@@ -140,6 +140,7 @@ Partial Module FuncoesDados
             TelaAlterar.chkCartao.Checked = Cartao
             TelaAlterar.chkTicket.Checked = Ticket
             TelaAlterar.ShowDialog()
+            TelaAlterar.Dispose()
 
             If AlterouCalendario = True Then
                 TelaAlteracaoCalendarioRecebimento = True
@@ -434,6 +435,7 @@ Partial Module FuncoesDados
 
             TelaControleCredito.modoContingencia = modoContingencia
             TelaControleCredito.ShowDialog()
+            TelaControleCredito.Dispose()
 
             If VoltaTelaOriginal() = False Then
                 TelaContaAssinada = False
@@ -589,6 +591,7 @@ Partial Module FuncoesDados
             Else
                 Dim TelaDesconto As New FRM_Desconto_Seleciona_Tipo
                 TelaDesconto.ShowDialog()
+                TelaDesconto.Dispose()
                 FrmEvento()
             End If
 
