@@ -100,6 +100,7 @@ Partial Public Module FuncoesDados
 
                 Dim FRM_Desconto As New FRM_Validador_Desconto
                 FRM_Desconto.ShowDialog()
+                FRM_Desconto.Dispose()
                 FrmEvento()
 
                 ' A blank validator left by the form refuses the discount.
@@ -121,6 +122,7 @@ Partial Public Module FuncoesDados
             Dim FRM_Desconto As New FRM_Desconto
             FRM_Desconto.txtValorConta.Caption = ValorConta
             FRM_Desconto.ShowDialog()
+            FRM_Desconto.Dispose()
 
             ' Only a positive amount left by the form counts as accepted.
             If CDbl2(ComCLS.DescontoNormal) > 0 Then
