@@ -231,6 +231,7 @@ Partial Public Module FuncoesDados
             tela.Gravar = ComCLS.Retorno2
             tela.Excluir = ComCLS.Retorno3
             tela.ShowDialog()
+            tela.Dispose()
             ' If this call fails, the web flag and user are restored before the function exits.
             If Not TrocaLojaPadrao() Then
                 VoltaTemOriginalWEB()
@@ -286,6 +287,7 @@ Partial Public Module FuncoesDados
             tela.Gravar = ComCLS.Retorno2
             tela.Excluir = ComCLS.Retorno3
             tela.ShowDialog()
+            tela.Dispose()
             If Not TrocaLojaPadrao() Then
                 Exit Function
             End If
@@ -337,6 +339,7 @@ Partial Public Module FuncoesDados
             tela.Gravar = ComCLS.Retorno2
             tela.Excluir = ComCLS.Retorno3
             tela.ShowDialog()
+            tela.Dispose()
             If Not TrocaLojaPadrao() Then
                 Exit Function
             End If
@@ -388,6 +391,7 @@ Partial Public Module FuncoesDados
             Try
                 tela = New FRM_Relatorios
                 tela.ShowDialog()
+                tela.Dispose()
             Catch ex As Exception
             End Try
             If Not TrocaLojaPadrao() Then
@@ -441,6 +445,7 @@ Partial Public Module FuncoesDados
             tela.Gravar = ComCLS.Retorno2
             tela.Excluir = ComCLS.Retorno3
             tela.ShowDialog()
+            tela.Dispose()
             If Not TrocaLojaPadrao() Then
                 Exit Function
             End If
@@ -493,6 +498,7 @@ Partial Public Module FuncoesDados
             tela.arzUPD = ComCLS.Retorno2
             tela.arzDEL = ComCLS.Retorno3
             tela.ShowDialog()
+            tela.Dispose()
 
             If Not TrocaLojaPadrao() Then Exit Function
 
@@ -546,6 +552,7 @@ Partial Public Module FuncoesDados
             tela.Gravar = ComCLS.Retorno2
             tela.Excluir = ComCLS.Retorno3
             tela.ShowDialog()
+            tela.Dispose()
             If Not TrocaLojaPadrao() Then
                 Exit Function
             End If
@@ -599,6 +606,7 @@ Partial Public Module FuncoesDados
             tela.AllowUpdate = ComCLS.Retorno2
             tela.AllowDelete = ComCLS.Retorno3
             tela.ShowDialog()
+            tela.Dispose()
             If Not TrocaLojaPadrao() Then
                 Exit Function
             End If
