@@ -151,6 +151,7 @@ Partial Public Module FuncoesDados
             End If
 
             cadastro.ShowDialog()
+            cadastro.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return retorno
@@ -221,6 +222,7 @@ Partial Public Module FuncoesDados
             cadastro.Gravar = ComCLS.Retorno2
             cadastro.Excluir = ComCLS.Retorno3
             cadastro.ShowDialog()
+            cadastro.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return retorno
@@ -288,6 +290,7 @@ Partial Public Module FuncoesDados
             cadastro.Gravar = ComCLS.Retorno2
             cadastro.Excluir = ComCLS.Retorno3
             cadastro.ShowDialog()
+            cadastro.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return retorno
@@ -355,6 +358,7 @@ Partial Public Module FuncoesDados
             cadastro.Gravar = ComCLS.Retorno2
             cadastro.Excluir = ComCLS.Retorno3
             cadastro.ShowDialog()
+            cadastro.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return retorno
@@ -420,6 +424,7 @@ Partial Public Module FuncoesDados
             cadastro.allowUpdate = ComCLS.Retorno2
             cadastro.allowDelete = ComCLS.Retorno3
             cadastro.ShowDialog()
+            cadastro.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return retorno
@@ -556,6 +561,7 @@ Partial Public Module FuncoesDados
 
             Dim car As New FRM_Retorno_Consignado
             car.ShowDialog()
+            car.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return retorno
@@ -618,6 +624,7 @@ Partial Public Module FuncoesDados
 
             Dim car As New FRM_Controle_Comodato
             car.ShowDialog()
+            car.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return retorno
@@ -689,6 +696,7 @@ Partial Public Module FuncoesDados
             End If
 
             FilME.ShowDialog()
+            FilME.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return retorno
@@ -820,6 +828,7 @@ Partial Public Module FuncoesDados
             ' back follows the dialog.
             Dim car As New FRM_MIX_MODELO
             car.ShowDialog()
+            car.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return retorno
