@@ -60,6 +60,7 @@ Partial Public Module FuncoesDados
 
             Dim frm As New FRM_MIX_LOJA
             frm.ShowDialog()
+            frm.Dispose()
 
             ' This runs only after ShowDialog returns, which means after the user has closed the
             ' screen.
@@ -130,6 +131,7 @@ Partial Public Module FuncoesDados
             frm.Gravar = ComCLS.Retorno2
             frm.Excluir = ComCLS.Retorno3
             frm.ShowDialog()
+            frm.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
@@ -190,6 +192,7 @@ Partial Public Module FuncoesDados
             frm.Gravar = ComCLS.Retorno2
             frm.Excluir = ComCLS.Retorno3
             frm.ShowDialog()
+            frm.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
@@ -257,6 +260,7 @@ Partial Public Module FuncoesDados
             frm.Gravar = ComCLS.Retorno2
             frm.Excluir = ComCLS.Retorno3
             frm.ShowDialog()
+            frm.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
@@ -329,6 +333,7 @@ Partial Public Module FuncoesDados
             frm.arzDelete = ComCLS.Retorno3
 
             frm.ShowDialog()
+            frm.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Exit Function
@@ -383,6 +388,7 @@ Partial Public Module FuncoesDados
 
             Dim frm As New FRM_Visualiza_Produtos_Vendidos
             frm.ShowDialog()
+            frm.Dispose()
 
             If VoltaUsuarioLogado() = False Then
                 Return False
@@ -425,6 +431,7 @@ Partial Public Module FuncoesDados
 
             Dim frm As New FRM_Visualiza_Produto_Por_Hora
             frm.ShowDialog()
+            frm.Dispose()
 
             If VoltaUsuarioLogado() = False Then
                 Return False
@@ -467,6 +474,7 @@ Partial Public Module FuncoesDados
 
             Dim frm As New FRM_Visualiza_Promotores
             frm.ShowDialog()
+            frm.Dispose()
 
             If VoltaUsuarioLogado() = False Then
                 Return False
@@ -512,6 +520,7 @@ Partial Public Module FuncoesDados
 
             Dim frm As New FRM_Visualiza_Comissoes_Pendentes
             frm.ShowDialog()
+            frm.Dispose()
 
             If VoltaUsuarioLogado() = False Then
                 Return False
@@ -575,6 +584,7 @@ Partial Public Module FuncoesDados
             ' setting also applies on the error path.
             ClassesDraveDex.ClasseFuncoesGerais.KeyBloqueado(False)
             frm.ShowDialog()
+            frm.Dispose()
 
             ' True depends only on restoring TemWEB. Whatever the user did in the product list
             ' does not change the result.
@@ -608,6 +618,7 @@ Partial Public Module FuncoesDados
             frm.Atendente = Atendente
             frm.Caixa = Caixa
             frm.ShowDialog()
+            frm.Dispose()
 
             Return True
         Catch ex As Exception
@@ -649,6 +660,7 @@ Partial Public Module FuncoesDados
 
             Dim frm As New FRM_Visualiza_Caixas
             frm.ShowDialog()
+            frm.Dispose()
 
             If VoltaUsuarioLogado() = False Then
                 Return False
@@ -696,6 +708,7 @@ Partial Public Module FuncoesDados
 
             Dim frm As New FRM_Visualiza_Pendencia_Ponto_FidelidadeWeb
             frm.ShowDialog()
+            frm.Dispose()
 
             If VoltaUsuarioLogado() = False Then
                 Return False
@@ -745,6 +758,7 @@ Partial Public Module FuncoesDados
 
             Dim frm As New Frm_Reimpressao_Caixas
             frm.ShowDialog()
+            frm.Dispose()
 
             If VoltaUsuarioLogado() = False Then
                 Return False
