@@ -63,6 +63,7 @@ Partial Public Module FuncoesDados
             FrmCadastroProdutos.altera = ComCLS.Retorno2
             FrmCadastroProdutos.deleta = ComCLS.Retorno3
             FrmCadastroProdutos.ShowDialog()
+            FrmCadastroProdutos.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
@@ -115,6 +116,7 @@ Partial Public Module FuncoesDados
 
             Dim OrdenaProdutosTouch As New Frm_Ordenacao_Produtos_Toch()
             OrdenaProdutosTouch.ShowDialog()
+            OrdenaProdutosTouch.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
@@ -162,6 +164,7 @@ Partial Public Module FuncoesDados
 
             Dim TEFADMUSER As New FRM_TEF_ADM()
             TEFADMUSER.ShowDialog()
+            TEFADMUSER.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
@@ -217,6 +220,7 @@ Partial Public Module FuncoesDados
             FRM_TICKETS.Gravar = ComCLS.Retorno2
             FRM_TICKETS.Excluir = ComCLS.Retorno3
             FRM_TICKETS.ShowDialog()
+            FRM_TICKETS.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
@@ -269,6 +273,7 @@ Partial Public Module FuncoesDados
             FORM_INTEGRACAO_PEDIDOS.Gravar = ComCLS.Retorno2
             FORM_INTEGRACAO_PEDIDOS.Excluir = ComCLS.Retorno3
             FORM_INTEGRACAO_PEDIDOS.ShowDialog()
+            FORM_INTEGRACAO_PEDIDOS.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
@@ -379,6 +384,7 @@ Partial Public Module FuncoesDados
             FrmPagamentoConta.arzControle = Controle
             FrmPagamentoConta.arzMultiplo = Multiplo
             FrmPagamentoConta.ShowDialog()
+            FrmPagamentoConta.Dispose()
 
             If PedidoRecebidoOk = True Then
                 Return True
