@@ -155,6 +155,7 @@ Partial Public Module FuncoesDados
 
             Dim Tela As New FRM_Inventario
             Tela.ShowDialog()
+            Tela.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
@@ -213,6 +214,7 @@ Partial Public Module FuncoesDados
 
             Dim Tela As New FRM_Composicoes
             Tela.ShowDialog()
+            Tela.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
@@ -272,6 +274,7 @@ Partial Public Module FuncoesDados
 
             Dim Tela As New FRM_Identificadores
             Tela.ShowDialog()
+            Tela.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
@@ -333,6 +336,7 @@ Partial Public Module FuncoesDados
 
             Dim Tela As New FRM_HappyHour
             Tela.ShowDialog()
+            Tela.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
