@@ -69,6 +69,7 @@ Partial Public Module FuncoesDados
         Try
             Dim EntregadorRec As New FRM_Recebimento_Motoqueiro
             EntregadorRec.ShowDialog()
+            EntregadorRec.Dispose()
             Processo = True
         Catch ex As Exception
             MontaMsgErro(ex.Message, True)
@@ -130,6 +131,7 @@ Partial Public Module FuncoesDados
                 FRMCFOP.Gravar = ComCLS.Retorno2
                 FRMCFOP.Excluir = ComCLS.Retorno3
                 FRMCFOP.ShowDialog()
+                FRMCFOP.Dispose()
                 ' TrocaLojaPadrao is called again after the dialog, and only then is the WEB mode
                 ' restored. These undo steps run in the reverse order of the setup.
                 If TrocaLojaPadrao() = False Then
@@ -187,6 +189,7 @@ Partial Public Module FuncoesDados
                 FRMfab.Gravar = ComCLS.Retorno2
                 FRMfab.Excluir = ComCLS.Retorno3
                 FRMfab.ShowDialog()
+                FRMfab.Dispose()
                 If TrocaLojaPadrao() = False Then
                     TelaCadastroTipoNota = False
                     Exit Function
@@ -245,6 +248,7 @@ Partial Public Module FuncoesDados
                 FRMfab.ConfPedidoVenda = Config.Licenca_PedidoOrcamento
                 FRMfab.ConfNFe = ComCLS.nfe_Emite
                 FRMfab.ShowDialog()
+                FRMfab.Dispose()
                 If TrocaLojaPadrao() = False Then
                     TelaCadastroTipoNotaCFOP = False
                     Exit Function
@@ -300,6 +304,7 @@ Partial Public Module FuncoesDados
                 FRMReg.Gravar = ComCLS.Retorno2
                 FRMReg.Excluir = ComCLS.Retorno3
                 FRMReg.ShowDialog()
+                FRMReg.Dispose()
                 If TrocaLojaPadrao() = False Then
                     TelaCadastroRegiao = False
                     Exit Function
@@ -355,6 +360,7 @@ Partial Public Module FuncoesDados
                 FRMfab.Gravar = ComCLS.Retorno2
                 FRMfab.Excluir = ComCLS.Retorno3
                 FRMfab.ShowDialog()
+                FRMfab.Dispose()
                 If TrocaLojaPadrao() = False Then
                     TelaCadastroCST = False
                     Exit Function
@@ -410,6 +416,7 @@ Partial Public Module FuncoesDados
                 FRMConta.Gravar = ComCLS.Retorno2
                 FRMConta.Excluir = ComCLS.Retorno3
                 FRMConta.ShowDialog()
+                FRMConta.Dispose()
                 If TrocaLojaPadrao() = False Then
                     TelaCadastroContasFinanceiras = False
                     Exit Function
@@ -504,6 +511,7 @@ Partial Public Module FuncoesDados
                 FRMfab.Gravar = ComCLS.Retorno2
                 FRMfab.Excluir = ComCLS.Retorno3
                 FRMfab.ShowDialog()
+                FRMfab.Dispose()
                 If TrocaLojaPadrao() = False Then
                     TelaCadastroEstoqueAuxiliar = False
                     Exit Function
@@ -532,6 +540,7 @@ Partial Public Module FuncoesDados
         Try
             Dim frmMotivoPadrao As New FRM_Motivo_Padrao
             frmMotivoPadrao.ShowDialog()
+            frmMotivoPadrao.Dispose()
             If ComCLS.arzMotivoPadrao <> "" Then
                 TelaExpliqueTwo = True
             Else
