@@ -175,6 +175,7 @@ Partial Module FuncoesDados
             End If
             TelaInput.txtInput.Refresh()
             TelaInput.ShowDialog()
+            TelaInput.Dispose()
 
             If VariavelInputPadrao = "" Then Exit Function
 
@@ -192,6 +193,7 @@ Partial Module FuncoesDados
             TelaFuncao.ComPagamento = arzPagamento
             TelaFuncao.permiteLancamentoManual = permiteLancamentoManual
             TelaFuncao.ShowDialog()
+            TelaFuncao.Dispose()
 
             ' The dialog reports the choice in nFuncaoSelecionada, and an empty value means no
             ' function was chosen.
@@ -356,6 +358,7 @@ Partial Module FuncoesDados
             TelaTransferencia.Gravar = ComCLS.Retorno2
             TelaTransferencia.Excluir = ComCLS.Retorno3
             TelaTransferencia.ShowDialog()
+            TelaTransferencia.Dispose()
 
             'Volta Tem web e loja
             If Not TrocaLojaPadrao() Then Exit Function
@@ -401,6 +404,7 @@ Partial Module FuncoesDados
             TelaSaida.arzUPT = ComCLS.Retorno2
             TelaSaida.arzDEL = ComCLS.Retorno3
             TelaSaida.ShowDialog()
+            TelaSaida.Dispose()
 
             If Not TrocaLojaPadrao() Then Exit Function
 
@@ -454,6 +458,7 @@ Partial Module FuncoesDados
             TelaCadastroTerminaisEst.Gravar = ComCLS.Retorno2
             TelaCadastroTerminaisEst.Excluir = ComCLS.Retorno3
             TelaCadastroTerminaisEst.ShowDialog()
+            TelaCadastroTerminaisEst.Dispose()
 
             'Volta Tem web e loja
             If Not TrocaLojaPadrao() Then Exit Function
@@ -495,6 +500,7 @@ Partial Module FuncoesDados
 
             Dim TelaValetes As New FRM_Valetes_Estacionamento
             TelaValetes.ShowDialog()
+            TelaValetes.Dispose()
 
             If VoltaUsuarioLogado() Then
                 TelaValetesEstacionamento = True
@@ -537,6 +543,7 @@ Partial Module FuncoesDados
             'Chama Tela
             Dim TelaEtiquetasCodigo As New FRM_Etiqueta_Codigo_Barras
             TelaEtiquetasCodigo.ShowDialog()
+            TelaEtiquetasCodigo.Dispose()
 
             'Volta Tem web e loja
             If Not TrocaLojaPadrao() Then Exit Function
