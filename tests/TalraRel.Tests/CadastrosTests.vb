@@ -30,6 +30,7 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Plano de Contas] WHERE [Nome Conta] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Descontos Tipos] WHERE [Nome Desconto] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9127")
+        Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 9127")
         Ambiente.Consulta("DELETE FROM [Contadores] WHERE [NomeContador] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Cadastro Ruas] WHERE [BAIRRO] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [CFOP] WHERE [Nome CFOP] LIKE 'TESTE I27%'")
@@ -43,6 +44,23 @@ Public Class CadastrosTests
         Ambiente.Consulta("DELETE FROM [Tickets] WHERE [Nome Ticket] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [TimesFutebol] WHERE [NomeTime] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Nº NFe Atual] WHERE [NomeCertificado] = 'TESTE I27'")
+    End Sub
+
+    ' Cadastros ▸ Clientes asked with the password: an operator who may sign in (ENTRADA) but not
+    ' open the customer register is refused, and the operator signed in before is current again
+    <Fact>
+    Public Sub ClientesRecusadoPelaSenhaVoltaOperador()
+        Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Loja], [Nome Funcionário], [Senha], [Membro de Perfil]) VALUES (9127, 1, 'TESTE I27 CAIXA', '" & ComSEG.CriptografaMisterChef("4321", True) & "', 0)")
+        Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Tela], [Modulo], [Loja], [Incluir], [Gravar], [Excluir], [Visualizar]) VALUES (9127, 'ENTRADA', 'RETAGUARDA', 1, 0, 0, 0, 1)")
+        Dim mensagens = Tela.Abre(Of FRM_Senha)(Sub() FuncoesDados.TelaCadastroClientes(True, False),
+            Sub(t)
+                For Each digitado In {"9127", "4321"}
+                    Tela.Digita(t, digitado)
+                Next
+            End Sub)
+        Assert.Contains(mensagens, Function(m) m.StartsWith("Acesso negado"))
+        Assert.Equal("1", Config.ConfigUsuarioCodigo)
+        Assert.Equal("ADMINISTRADOR", Config.ConfigUsuarioNome)
     End Sub
 
     ' Cadastros ▸ Bairros: F3 starts a new neighbourhood, F3 again saves it with its store
