@@ -1373,7 +1373,7 @@ Public Class Pedido
     ''' <summary>
     ''' Acts on the order passed in, not on Me. It sets IdDAV from the DAV whose reference is
     ''' the order number and whose acquirer name equals the customer's registered name in that
-    ''' store. It returns the same object, or Nothing if an exception is logged first.
+    ''' store. It returns the same object, also when an exception is logged.
     ''' </summary>
     Public Function ConsultaIdDav(ByVal pedido As Pedido) As Pedido
         Dim result As Pedido
@@ -1403,6 +1403,7 @@ Public Class Pedido
             result = pedido
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me)
+            result = pedido
         End Try
 
         Return result
