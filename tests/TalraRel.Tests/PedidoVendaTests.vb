@@ -181,4 +181,14 @@ Public Class PedidoVendaTests
         Assert.Equal(DialogResult.OK, resultado)
     End Sub
 
+    ' An ordinary order saved with no planned return date is read back whole (Pedido.ConsultarPedido)
+    <Fact>
+    Public Sub PedidoSemRetornoPrevistoConsultado()
+        Dim numero = CInt(Ambiente.Consulta("Execute PEDIDO_INSERT 1, " & Cliente & ", 0, 0, 0, '" & Date.Today.ToString("yyyy-MM-dd") & "', NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, 'ADMINISTRADOR', 1, '" & Guid.NewGuid().ToString() & "'").Rows(0)(0))
+        Ambiente.Consulta("Execute PEDIDO_ITEM_INSERT " & numero & ", 1, " & Produto1 & ", 2, 0, 0, 'ADMINISTRADOR', 1, 0, 0, NULL, NULL")
+        Dim pedido = (New Pedido).ConsultarPedido(numero, 1, False, False, False)
+        Assert.Equal(numero, pedido.CodigoPedido)
+        Assert.Single(pedido.Itens)
+    End Sub
+
 End Class
