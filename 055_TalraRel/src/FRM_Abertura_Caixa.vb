@@ -393,6 +393,8 @@ Public Class FRM_Abertura_Caixa
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            Me.Show()
+            LimpaeFoco(txtTroco, False)
         End Try
     End Sub
 
