@@ -276,7 +276,9 @@ Partial Public Class FRM_Cadastro_Clientes
 
             ' The picture is loaded from the chosen file, not from the copy. A Bitmap built from a
             ' path keeps that file locked while it is shown.
+            Dim imagemAnterior As System.Drawing.Image = pboxFoto.Image
             pboxFoto.Image = New System.Drawing.Bitmap(arqImagem)
+            If imagemAnterior IsNot Nothing Then imagemAnterior.Dispose()
             pboxFoto.Visible = True
             GridControl1.Visible = False
 
