@@ -15,12 +15,13 @@ if [ ! -S "$sock" ] || ! mariadb-admin --socket="$sock" -uroot ping >/dev/null 2
     mariadb-install-db --user=root --datadir="$data" --auth-root-authentication-method=normal \
       --lower-case-table-names=1 >/dev/null
   fi
-  # case-insensitive names and text, as SQL Server's default collation; backslashes are plain text
+  # case-insensitive names and text, as SQL Server's default collation; backslashes are plain text;
+  # an UPDATE's SET expressions all read the row's old values, as in SQL Server
   setsid mariadbd --user=root --datadir="$data" --socket="$sock" --skip-networking \
     --pid-file="$data/mysqld.pid" --log-error="$data/error.log" \
     --lower-case-table-names=1 --character-set-server=utf8mb4 \
     --collation-server=utf8mb4_uca1400_as_ci \
-    --sql-mode=NO_BACKSLASH_ESCAPES,STRICT_TRANS_TABLES,NO_ENGINE_SUBSTITUTION \
+    --sql-mode=NO_BACKSLASH_ESCAPES,STRICT_TRANS_TABLES,NO_ENGINE_SUBSTITUTION,SIMULTANEOUS_ASSIGNMENT \
     --max-connections=500 --innodb-strict-mode=0 >/dev/null 2>&1 &
   for _ in $(seq 60); do mariadb-admin --socket="$sock" -uroot ping >/dev/null 2>&1 && break; sleep 0.5; done
 fi
