@@ -116,10 +116,15 @@ Public Class FRM_Vendas_Entrega_Mapa_1024x768
             End If
             For Each Dr As DataRow In Dt.Rows
                 ' Calcula o Total de Tempo do Pedido
-                Dim hora_pedido As Long = DateDiff(DateInterval.Minute, CDate(Dr("Hora")), CDate(Dr("Previsao")))
+                ' A null Previsao leaves both far off, so no agreed-time rule applies.
+                Dim hora_pedido As Long = Integer.MaxValue
                 ' Minutes left until the promised time. This is zero or negative once it has
                 ' passed, which is what the red branch tests.
-                Dim hora_rest As Long = DateDiff(DateInterval.Minute, Now, CDate(Dr("Previsao")))
+                Dim hora_rest As Long = Integer.MaxValue
+                If Not IsDBNull(Dr("Previsao")) Then
+                    hora_pedido = DateDiff(DateInterval.Minute, CDate(Dr("Hora")), CDate(Dr("Previsao")))
+                    hora_rest = DateDiff(DateInterval.Minute, Now, CDate(Dr("Previsao")))
+                End If
                 Dim MinutosAcumulados As Integer
                 ' A null Minutos leaves the accumulated time at 0 for the colour tests.
                 If Not IsDBNull(Dr("Minutos")) Then
