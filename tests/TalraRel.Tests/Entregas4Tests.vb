@@ -152,6 +152,23 @@ Public Class Entregas4Tests
         End Try
     End Sub
 
+    ' a deposit over the order (150,00 on an order of 100,00) is refused, not taken and scheduled
+    <Fact>
+    Public Sub AgendamentoRecusaSinalMaiorQueOPedido()
+        Licenca_Entrega_Programada = True
+        Config.Config_Entrega_Habilitar_Entrega_Programada = True
+        Dim agendado As Boolean
+        Dim mensagens = Tela.Abre(Of FRM_Vendas_Entrega_EP_Agendamento)(Sub() agendado = TelaEntregaProgramada_Agendamento("", "99485", "100,00", False, "", ""),
+            Sub(t)
+                CType(Tela.Membro(t, "txtDataAgenda"), DevExpress.XtraEditors.DateEdit).DateTime = Today.AddDays(1).AddHours(10)
+                CType(Tela.Membro(t, "cbFormaPgto"), ComboBox).SelectedIndex = 0
+                CType(Tela.Membro(t, "txtValor"), Control).Text = "150,00"
+                GetType(FRM_Vendas_Entrega_EP_Agendamento).GetMethod("AdicionaPgtoGrid", Tela.Flags).Invoke(t, Nothing)
+            End Sub)
+        Assert.Equal({"O valor escolhido já ultrapassa o valor do pedido !"}, mensagens)
+        Assert.False(agendado)
+    End Sub
+
     ' The delivery map's "Filtrar Entrega Programada" with the filter's agreed period
     ' shows the scheduled order inside it, with its agreed hour and note, not one outside it nor
     ' an order not scheduled
