@@ -214,6 +214,7 @@ Partial Module FuncoesDados
             End If
             If ComCLS.ChecaDireitoAcesso("SPED", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If ValorTemOriginalWEB() = False Then TelaGeradorSped = False : Exit Function
@@ -250,6 +251,7 @@ Partial Module FuncoesDados
             End If
             If ComCLS.ChecaDireitoAcesso("PRÉ SPED PIS COFINS", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If ValorTemOriginalWEB() = False Then TelaGeradorPreSpedPisCofins = False : Exit Function
@@ -367,6 +369,7 @@ OK:         PedidoCompleto = True
             End If
             If ComCLS.ChecaDireitoAcesso("LANÇAMENTO DE PRODUTOS CORTESIA", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If ValorTemOriginalWEB() = False Then TelaLancaProdutoCortesia = False : Exit Function
@@ -473,6 +476,7 @@ OK:         PedidoCompleto = True
             End If
             If ComCLS.ChecaDireitoAcesso("VISUALIZA PEDIDOS DE ENTREGA", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             Dim frm_V_pedidos2 As New FRM_Visualiza_Cupons_Geral
