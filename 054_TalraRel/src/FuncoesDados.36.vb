@@ -233,7 +233,7 @@ Partial Public Module FuncoesDados
             TelaAbre.StartPosition = FormStartPosition.CenterScreen
             TelaAbre.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -243,7 +243,7 @@ Partial Public Module FuncoesDados
             Tela.StartPosition = FormStartPosition.CenterScreen
             Tela.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
