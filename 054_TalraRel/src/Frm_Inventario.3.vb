@@ -301,7 +301,7 @@ Partial Public Class FRM_Inventario
             Dim pageHF As DevExpress.XtraPrinting.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
             Figura = PictureBox1.Image
 
-            link1.PageHeaderFooter = CabecalhoDoc
+            link1.PageHeaderFooter = pageHF
 
             ' XtraPrinting margins are in hundredths of an inch, so 5 is 0.05 inch and 10 is 0.1
             ' inch.
@@ -423,8 +423,8 @@ Partial Public Class FRM_Inventario
     ''' </summary>
     Private Sub CoditoProdutoADD()
         Try
-            ' Difference here is current stock minus counted, so 10 in stock and 8 counted gives
-            ' 2.
+            ' Difference here is counted minus current stock, so 10 in stock and 8 counted gives
+            ' -2.
             If GridView2.DataRowCount <> 0 Then
                 'apos a leitura, carrega a linha do produto na tela
                 LinhaInventarioADD(txtCodigoProduto.Text,
@@ -436,7 +436,7 @@ Partial Public Class FRM_Inventario
                                    txtUnidadeVenda.Text,
                                    txtQuantidadeContada.Text,
                                    txtQuantidadeAtual.Text,
-                                   Util.Conversoes.Converters.CDbl2(txtQuantidadeAtual.Text) - Util.Conversoes.Converters.CDbl2(txtQuantidadeContada.Text),
+                                   Util.Conversoes.Converters.CDbl2(txtQuantidadeContada.Text) - Util.Conversoes.Converters.CDbl2(txtQuantidadeAtual.Text),
                                    txtFornecedor.Text,
                                    txtFator.Text, "", "",
                                    chkPorUNDCompra.Checked, False)
@@ -453,7 +453,7 @@ Partial Public Class FRM_Inventario
                                    txtUnidadeVenda.Text,
                                    txtQuantidadeContada.Text,
                                    txtQuantidadeAtual.Text,
-                                   FuncoesDados.CDbl2(txtQuantidadeAtual.Text) - FuncoesDados.CDbl2(txtQuantidadeContada.Text),
+                                   FuncoesDados.CDbl2(txtQuantidadeContada.Text) - FuncoesDados.CDbl2(txtQuantidadeAtual.Text),
                                    txtFornecedor.Text,
                                    txtFator.Text, "", "",
                                    chkPorUNDCompra.Checked, False)
