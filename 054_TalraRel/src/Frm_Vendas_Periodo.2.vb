@@ -62,6 +62,9 @@ Partial Public Class Frm_Vendas_Periodo
                 COOAtual = DS.Tables(0).Rows(i).Item("COO")
                 DataAtual = DS.Tables(0).Rows(i).Item("Data Movimento")
             Next
+            If COOAtual <> 0 AndAlso COOAtual >= COO Then
+                Return DataAtual
+            End If
             ' "Not found", a failed query and an exception all give the default Date; an
             ' exception also shows its message.
             Return Nothing
@@ -318,7 +321,10 @@ Partial Public Class Frm_Vendas_Periodo
         ' This call must run before the query text is built, because it sets UsarCLS.Retorno1 and
         ' Retorno2, which bound the COO range below. The serial is passed already quoted by
         ' C_strCampo, since the called function concatenates it as given.
-        RetornaIntervaloCOODataMovimento(FuncoesDados.UsarCLS.C_strCampo(NumSerieEcf, False, 1, False), CInt(FuncoesDados.UsarCLS.C_numCampo(NumEcf, False)), FuncoesDados.UsarCLS.C_numCampo(UsarCLS.ConfigLoja, False), CRZ)
+        If RetornaIntervaloCOODataMovimento(FuncoesDados.UsarCLS.C_strCampo(NumSerieEcf, False, 1, False), CInt(FuncoesDados.UsarCLS.C_numCampo(NumEcf, False)), FuncoesDados.UsarCLS.C_numCampo(UsarCLS.ConfigLoja, False), CRZ) Is Nothing Then
+            TipoTributo = ""
+            Exit Function
+        End If
 
         ' Commas become dots before TipoTributo is compared with TRIBUTO plus ALIQUOTA converted
         ' to varchar.
