@@ -58,6 +58,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
     ''' Same steps and rules as btnGrupo8, using this button's caption.
     ''' </summary>
     Private Sub btnGrupo9_OnCliqueDoMouse(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnGrupo9.OnCliqueDoMouse
+        Dim subgrupoAnterior As String = txtSubgrupoSelect.Text
         Try
             If TrocandoOrdem And Not btnGrupo9.Text = arzGrupo Then Exit Sub
             If btnGrupo9.Text = "" Then Exit Sub
@@ -70,7 +71,8 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
             End If
             CarregaProduto(btnGrupo9.Text)
         Catch ex As Exception
-
+            txtSubgrupoSelect.Text = subgrupoAnterior
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -78,6 +80,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
     ''' Same steps and rules as btnGrupo8, using this button's caption.
     ''' </summary>
     Private Sub btnGrupo10_OnCliqueDoMouse(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnGrupo10.OnCliqueDoMouse
+        Dim subgrupoAnterior As String = txtSubgrupoSelect.Text
         Try
             If TrocandoOrdem And Not btnGrupo10.Text = arzGrupo Then Exit Sub
             If btnGrupo10.Text = "" Then Exit Sub
@@ -90,7 +93,8 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
             End If
             CarregaProduto(btnGrupo10.Text)
         Catch ex As Exception
-
+            txtSubgrupoSelect.Text = subgrupoAnterior
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -98,6 +102,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
     ''' Same steps and rules as btnGrupo8, using this button's caption.
     ''' </summary>
     Private Sub btnGrupo11_OnCliqueDoMouse(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnGrupo11.OnCliqueDoMouse
+        Dim subgrupoAnterior As String = txtSubgrupoSelect.Text
         Try
             If TrocandoOrdem And Not btnGrupo11.Text = arzGrupo Then Exit Sub
             If btnGrupo11.Text = "" Then Exit Sub
@@ -110,7 +115,8 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
             End If
             CarregaProduto(btnGrupo11.Text)
         Catch ex As Exception
-
+            txtSubgrupoSelect.Text = subgrupoAnterior
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -118,6 +124,7 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
     ''' Same steps and rules as btnGrupo8, using this button's caption.
     ''' </summary>
     Private Sub btnGrupo12_OnCliqueDoMouse(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnGrupo12.OnCliqueDoMouse
+        Dim subgrupoAnterior As String = txtSubgrupoSelect.Text
         Try
             If TrocandoOrdem And Not btnGrupo12.Text = arzGrupo Then Exit Sub
             If btnGrupo12.Text = "" Then Exit Sub
@@ -130,7 +137,8 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
             End If
             CarregaProduto(btnGrupo12.Text)
         Catch ex As Exception
-
+            txtSubgrupoSelect.Text = subgrupoAnterior
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
