@@ -117,6 +117,29 @@ Public Class FiscalTests
         End Try
     End Sub
 
+    ' A cancelled NF-e's two signed-account charges of one customer, the second saved without a
+    ' credit (Entrada NULL): each gives back its own amount, 50 - 20 from the first entry on and
+    ' 30 from the second on
+    <Fact>
+    Public Sub NFeCanceladaEstornaCadaAssinada()
+        Const guid As String = "9a0c3e2a-0b6f-4f0e-9d6a-93044000a001"
+        Ambiente.Consulta("DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = 93002")
+        Ambiente.Consulta("INSERT INTO [Conta Corrente Assinada] ([Código Cliente], [Loja], [Entrada], [Saida], [Saldo], [GuidNfe]) VALUES (93002, 1, 20, 50, 0, '" & guid & "'), (93002, 1, NULL, 30, 0, '" & guid & "')")
+        Ambiente.Consulta("UPDATE [Conta Corrente Assinada] SET [N Controle] = [CONTROLE] WHERE [Código Cliente] = 93002")
+        Config.ConfigDataCaixa = Today.ToShortDateString()
+        Config.ConfigUsuarioNomeProvisorio = "ADMINISTRADOR"
+        Try
+            Using t As New FRM_Consulta_NFe()
+                t.GetType().GetMethod("EstornaAssinada", Flags).Invoke(t, {93044L, 1, "", guid, "CLIENTE DESISTIU"})
+            End Using
+            Dim saldos = Ambiente.Consulta("SELECT [Saldo] FROM [Conta Corrente Assinada] WHERE [Código Cliente] = 93002 ORDER BY [CONTROLE]")
+            Assert.Equal(30D, CDec(saldos.Rows(0)(0)))
+            Assert.Equal(60D, CDec(saldos.Rows(1)(0)))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = 93002")
+        End Try
+    End Sub
+
     ' The SINTEGRA file of February 2013 (report 35's screen) for the store: its
     ' heading records (10, 11) and its closing one (90) with the store's CNPJ
     ' Written by ProcPAF's Frm_Vendas_Periodo (FrmSintegra), as the screen hands it on
