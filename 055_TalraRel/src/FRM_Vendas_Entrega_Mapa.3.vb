@@ -205,10 +205,11 @@ Partial Public Class FRM_Vendas_Entrega_Mapa
             ' Colour rules: green when the order is a counter pickup or has left. Otherwise red
             ' once the promised time is reached or passed. Orange when it is less than Tempo1 (5)
             ' minutes away. Blue otherwise. For example, promised at 20:10 and now 20:07 gives 3,
-            ' which is orange. An empty promised time makes CDate throw here; the error is
-            ' reported and this row is not added.
+            ' which is orange. An empty promised time gives blue.
             If ArmazenaRetiradaBalcao = True Or ArmazenaSaidaMotoqueiro = True Then
                 meuItem.ForeColor = Drawing.Color.Green
+            ElseIf Not IsDate(HoraCombinada) Then
+                meuItem.ForeColor = Drawing.Color.RoyalBlue
             ElseIf DateDiff(DateInterval.Minute, Now, CDate(HoraCombinada)) <= 0 Then
                 'Red
                 meuItem.ForeColor = Drawing.Color.Red
