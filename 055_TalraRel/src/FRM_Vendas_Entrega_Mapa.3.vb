@@ -131,7 +131,7 @@ Partial Public Class FRM_Vendas_Entrega_Mapa
                 End If
                 ' PreechePedidos reads ArmazenaRetiradaBalcao and ArmazenaSaidaMotoqueiro
                 ' directly, so LimpaPedido must run only after it returns.
-                If PreechePedidos(ArmazenaPedido, ArmazenaTelefone, ArmazenaNome, ArmazenaEndereco, ArmazenaHora, ArmazenaTempo, ArmazenaSaida, ArmazenaHoraCombinada, ArmazenaEntregador, ArmazenaCliente, ArmazenaMinutos, ArmazenaImagem) = True Then
+                If PreechePedidos(ArmazenaPedido, ArmazenaTelefone, ArmazenaNome, ArmazenaEndereco, ArmazenaHora, ArmazenaTempo, ArmazenaSaida, ArmazenaHoraCombinada, ArmazenaEntregador, ArmazenaCliente, If(ArmazenaMinutos = "", 0, CInt(ArmazenaMinutos)), ArmazenaImagem) = True Then
                     LimpaPedido()
                 Else
                     CarregaPedidos = False
