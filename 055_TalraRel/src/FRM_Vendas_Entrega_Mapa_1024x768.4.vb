@@ -236,14 +236,14 @@ Partial Public Class FRM_Vendas_Entrega_Mapa_1024x768
             Tempo2 = CInt(C_dblCampo(UsarCLS.Config_Entrega_Muda_Cor_Faltando_Quanto_Para_Padrao))
             TempoLimite = CInt(C_dblCampo(UsarCLS.Config_Entrega_Muda_Cor_Faltando_Quanto_Hora_Combinada))
 
-            Dim aTempo1 As Long
-            Dim aTempo2 As Long
+            ' An empty HoraCombinada leaves both far off, so no agreed-time rule applies.
+            Dim aTempo1 As Long = Integer.MaxValue
+            Dim aTempo2 As Long = Integer.MaxValue
 
-            ' CDate is called on Hora and HoraCombinada without the IsDate checks used above. A
-            ' row without valid dates makes this throw, the row is not added, and FrmPedido stops
-            ' the refresh.
-            aTempo1 = DateDiff(DateInterval.Minute, CDate(Hora), CDate(HoraCombinada))
-            aTempo2 = DateDiff(DateInterval.Minute, Now, CDate(HoraCombinada))
+            If IsDate(HoraCombinada) Then
+                aTempo1 = DateDiff(DateInterval.Minute, CDate(Hora), CDate(HoraCombinada))
+                aTempo2 = DateDiff(DateInterval.Minute, Now, CDate(HoraCombinada))
+            End If
 
             ' The order of these branches sets precedence. Counter pickup or a departed courier is
             ' always green. A promised time already reached is red even if later rules would also
