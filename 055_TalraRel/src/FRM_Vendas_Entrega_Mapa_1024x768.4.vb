@@ -143,7 +143,7 @@ Partial Public Class FRM_Vendas_Entrega_Mapa_1024x768
                 ' PreechePedidos reads the colour flags from the fields itemRetirada and
                 ' itemEntregadorSaida, not from its parameters. It must therefore run before
                 ' FrmClear resets those flags for the next row.
-                If PreechePedidos(itemPedido, itemTelefone, itemNomeCliente, itemEndereco, itemHora, itemTempo, itemSaida, itemHoraCombinada, itemEntregador, itemCliente, itemMinutos, itemImagem, itemLoja) = True Then
+                If PreechePedidos(itemPedido, itemTelefone, itemNomeCliente, itemEndereco, itemHora, itemTempo, itemSaida, itemHoraCombinada, itemEntregador, itemCliente, If(itemMinutos = "", 0, CInt(itemMinutos)), itemImagem, itemLoja) = True Then
                     FrmNullo()
                     FrmClear()
                 Else
