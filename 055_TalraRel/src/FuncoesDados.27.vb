@@ -500,7 +500,7 @@ Partial Module FuncoesDados
         Try
             ' The subquery fetches the name of the parent account (Plano 1) of a level-2 account.
             ' The result is True only when CampoOptional returns True.
-            If UsarCLS.CampoOptional(StringConnR, "SELECT (SELECT [Nome Conta] FROM [Plano de Contas] WHERE [Código Conta] = P.[Plano 1]) as [Nome Conta] FROM [Plano de Contas] P WHERE (P.[Plano 1] IS NOT NULL Or P.[Plano 1] <> '') AND P.[Número Plano] = 2 AND P.[Nome Conta] = " & crtTexto(PlanoDois), TemWEB, True, "Nome Conta", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "") = True Then
+            If UsarCLS.CampoOptional(StringConnR, "SELECT (SELECT [Nome Conta] FROM [Plano de Contas] WHERE [Código Conta] = P.[Plano 1]) as [Nome Conta] FROM [Plano de Contas] P WHERE (P.[Plano 1] IS NOT NULL And P.[Plano 1] <> '') AND P.[Número Plano] = 2 AND P.[Nome Conta] = " & crtTexto(PlanoDois), TemWEB, True, "Nome Conta", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "") = True Then
                 ret = True
             Else
                 ret = False
