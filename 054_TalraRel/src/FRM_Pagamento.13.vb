@@ -294,6 +294,7 @@ Partial Public Class FRM_Pagamento
         Try
             Dim CalculadoraView As New Frm_Calculadora
             CalculadoraView.ShowDialog()
+            CalculadoraView.Dispose()
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", True)
         End Try
