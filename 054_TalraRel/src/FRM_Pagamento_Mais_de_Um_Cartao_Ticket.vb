@@ -706,6 +706,7 @@ Public Class FRM_Pagamento_Mais_de_Um_Cartao_Ticket
             If Me.GridView2.FocusedRowHandle < 0 Then Return False
             Dim FRM As New Frm_Calculadora
             Call FRM.ShowDialog()
+            Call FRM.Dispose()
             ' An empty TotalCalculadora after the dialog means no result, and the cell is left
             ' unchanged.
             If TotalCalculadora = "" Then Return False
