@@ -1043,6 +1043,7 @@ Public Class FRM_Pagamento_Varios_Cartoes_Tickets
         Try
             Dim frmCalc As New Frm_Calculadora
             frmCalc.ShowDialog()
+            frmCalc.Dispose()
         Catch ex As Exception
 
         End Try
