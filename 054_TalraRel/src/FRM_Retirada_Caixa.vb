@@ -719,6 +719,7 @@ Public Class FRM_Retirada_Caixa
 
             Dim frmCalc As New Frm_Calculadora
             frmCalc.ShowDialog()
+            frmCalc.Dispose()
 
             ' An empty calculator total leaves the row unchanged.
             If Trim(FuncoesDados.TotalCalculadora) = "" Then
