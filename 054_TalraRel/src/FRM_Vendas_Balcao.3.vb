@@ -557,6 +557,7 @@ Partial Public Class FRM_Vendas_Balcao
                     Dim calculadora As New Frm_Calculadora()
                     ' Shown modally, so the sale cannot go on until the calculator closes.
                     calculadora.ShowDialog()
+                    calculadora.Dispose()
                     ' Input is cleared and refocused so the next product code can be typed at
                     ' once.
                     LimpaeFoco(txtInputDado, True)
