@@ -110,6 +110,7 @@ Partial Public Class FRM_Vendas_Balcao
             ' selected, so the method returns before locking the form.
             Dim FocaCancelamento As New FRM_TEF_Cancelamento
             FocaCancelamento.ShowDialog()
+            FocaCancelamento.Dispose()
             If (Cancela_Cupom_COO) = "" Then
                 txtInputDado.Focus()
                 Return
