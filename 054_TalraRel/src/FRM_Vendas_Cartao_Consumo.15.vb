@@ -302,6 +302,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
             Dim frmTefCanc As New FRM_TEF_Cancelamento
             frmTefCanc.ShowDialog()
+            frmTefCanc.Dispose()
             ' An empty COO after the dialog means no coupon was chosen. The method returns before
             ' anything is locked or sent to the terminal.
             If Cancela_Cupom_COO = "" Then
