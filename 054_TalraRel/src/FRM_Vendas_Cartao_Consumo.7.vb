@@ -48,6 +48,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             frm.GuidVendaGravar = GuidVendaGravar
             frm.frmVenda = Me
             frm.ShowDialog()
+            frm.Dispose()
             ' The happy-hour form can change the shared flag while the dialog is open. It is
             ' cleared to False just before, so this reads only what that dialog set.
             InicioPedido = FRM_Vendas_Cartao_Consumo.TratandoItemHappyHour
