@@ -174,6 +174,7 @@ Partial Public Class FRM_Vendas_Entrega
         Try
             Dim frmTEFCancelamento As New FRM_TEF_Cancelamento
             frmTEFCancelamento.ShowDialog()
+            frmTEFCancelamento.Dispose()
 
             ' An empty COO after the dialog means nothing was chosen to cancel, so return before
             ' locking the menus.
