@@ -652,6 +652,7 @@ Public Class FRM_Vendas_Entrega_EP_Agendamento
             Dim calculadora As New Frm_Calculadora
 
             calculadora.ShowDialog()
+            calculadora.Dispose()
 
 
         Catch ex As Exception
