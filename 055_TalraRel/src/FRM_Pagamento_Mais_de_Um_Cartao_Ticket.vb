@@ -850,6 +850,7 @@ Public Class FRM_Pagamento_Mais_de_Um_Cartao_Ticket
             'Formulário da calculadora
             Dim calcula As New Frm_Calculadora
             calcula.ShowDialog()
+            calcula.Dispose()
             'preenche
             If TotalCalculadora = "" Then
                 calculadora = False
