@@ -412,6 +412,7 @@ Partial Public Class FRM_Pagamento_Varios_Cartoes_Tickets
         Try
             Dim Frm_Calc As New Frm_Calculadora
             Frm_Calc.ShowDialog()
+            Frm_Calc.Dispose()
         Catch ex As Exception
         End Try
     End Sub
