@@ -480,6 +480,7 @@ Partial Public Class FRM_Vendas_Balcao
                     Dim frm As New Frm_Calculadora
 
                     frm.ShowDialog()
+                    frm.Dispose()
                     LimpaeFoco(txtInputDado, True)
             End Select
             Exit Sub
