@@ -346,6 +346,7 @@ Partial Public Class FRM_Vendas_Balcao
         Try
             Dim frm As New FRM_TEF_Cancelamento
             frm.ShowDialog()
+            frm.Dispose()
             ' The cancellation dialog fills in the receipt data; an empty COO means nothing was
             ' chosen.
             If Cancela_Cupom_COO = "" Then
