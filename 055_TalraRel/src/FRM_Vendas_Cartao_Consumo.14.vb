@@ -492,6 +492,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             Dim Cancela_TEF As New FRM_TEF_Cancelamento
 
             Cancela_TEF.ShowDialog()
+            Cancela_TEF.Dispose()
 
             If Cancela_Cupom_COO = "" Then
 
