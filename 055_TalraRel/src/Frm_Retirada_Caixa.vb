@@ -512,6 +512,7 @@ Public Class FRM_Retirada_Caixa
             FrmTempo = New Frm_Calculadora()
 
             FrmTempo.ShowDialog()
+            FrmTempo.Dispose()
 
             ' A blank calculator total means nothing was entered, and the row keeps its value.
             If Trim(FuncoesDados.TotalCalculadora) = "" Then Return False
