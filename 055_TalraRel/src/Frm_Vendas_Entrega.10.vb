@@ -518,6 +518,7 @@ Partial Public Class FRM_Vendas_Entrega
 
             Dim frm As FRM_TEF_Cancelamento = New FRM_TEF_Cancelamento
             frm.ShowDialog()
+            frm.Dispose()
             ' An empty COO means the dialog closed without choosing a receipt, so no TEF call is
             ' made.
             If Cancela_Cupom_COO = "" Then
