@@ -326,6 +326,7 @@ Partial Public Module FuncoesDados
 
                                     'se saltar o cancelamento e ser impresso 3x1, colocar a variavel com número de itens fracionados
                                     totItensFracaoCanc = totItensFracaoCanc + 1
+                                    Controle.Items(item).ImageIndex = 3
 
                                 ElseIf UsarECF.CancelaItemECF(Config.Config_Perifericos_Modelo_ECF, SeqItem, Config.TerminalNumero, ClasseFuncoesGerais.ConfigLoja, _
                                   ComCLS.comTempECF, Config.ConexaoDadosLocal, Config.Config_Perifericos_Serie_ECF, Config.Config_Perifericos_Numero_ECF) = True Then
@@ -335,11 +336,11 @@ Partial Public Module FuncoesDados
 
                                     'se saltar o cancelamento e ser impresso 3x1, colocar a variavel com número de itens fracionados
                                     totItensFracaoCanc = totItensFracaoCanc + 1
+                                    Controle.Items(item).ImageIndex = 3
 
                                 End If
 
                                 Threading.Thread.Sleep(300)
-                                Controle.Items(item).ImageIndex = 3
                                 Controle.Refresh()
                             End If
                         Next
