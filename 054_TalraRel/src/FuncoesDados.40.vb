@@ -44,6 +44,7 @@ Partial Public Module FuncoesDados
             '---Verifica acesso
             If ComCLS.acessoConfirma("CADASTRO DE UNIDADES", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1, True) = False Then
                 telaCadastroUnidade = False
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -143,6 +144,7 @@ Partial Public Module FuncoesDados
             '---Verifica acesso
             If ComCLS.ChecaDireitoAcesso("VISUALIZA RELATORIOS GERADOS", ClassesDraveDex.Configuracoes.Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, ClassesDraveDex.Configuracoes.Config.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
