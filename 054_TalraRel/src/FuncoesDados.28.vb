@@ -392,7 +392,7 @@ Partial Module FuncoesDados
                 If Not UsuarioTrocaLogado() Then Exit Function
             End If
 
-            If Not ComCLS.acessoConfirma("SAIDA DE ALMOXARIFADO", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1, True) Then Exit Function
+            If Not ComCLS.acessoConfirma("SAIDA DE ALMOXARIFADO", Config.ConfigUsuarioCodigo, "", 0, 0, 0, 1, True) Then VoltaUsuarioLogado() : Exit Function
 
             If Not ValorTemOriginalWEB() Then Exit Function
             Config.TemWEB = ComWEB
