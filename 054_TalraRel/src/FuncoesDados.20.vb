@@ -310,6 +310,7 @@ Partial Public Module FuncoesDados
                 TelaControl.gbox1.Text = " Funcionário"
                 TelaControl.ShowDialog()
             End If
+            TelaControl.Dispose()
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
