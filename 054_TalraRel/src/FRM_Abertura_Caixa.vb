@@ -375,6 +375,7 @@ ProsseguiAbertura:
             Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+            If ModoBackGround = False Then Me.Show() : LimpaeFoco(txtTroco, False)
         End Try
     End Sub
 
