@@ -34,22 +34,21 @@ Public Class FRM_Ajuste_Preco_Produto
 
             If PreencheComboBox(cbGrupo, "SELECT DISTINCT(DESCRIÇÃO) AS GRUPO FROM [GRUPO SUBGRUPO] " & _
                                    "WHERE GRUPO = 'GRUPO' ORDER BY DESCRIÇÃO", "GRUPO", "") = False Then
-                ' A failed combo fill still returns True, so the Load handler keeps the form open
-                ' with that list unfilled.
-                PageLoad = True
+                ' A failed combo fill returns False, so the Load handler closes the form.
+                PageLoad = False
                 Exit Function
             End If
 
 
             If PreencheComboBox(cbSubgrupo, "SELECT DISTINCT(DESCRIÇÃO) AS SUBGRUPO FROM [GRUPO SUBGRUPO] " & _
                                            "WHERE GRUPO = 'SUBGRUPO' ORDER BY DESCRIÇÃO", "SUBGRUPO", "") = False Then
-                PageLoad = True
+                PageLoad = False
                 Exit Function
             End If
 
             If PreencheComboBox(cbFornecedor, "SELECT DISTINCT([NOME FORNECEDOR]) AS FORNECEDOR FROM [FORNECEDORES]" & _
                                            " ORDER BY [NOME FORNECEDOR]", "FORNECEDOR", "") = False Then
-                PageLoad = True
+                PageLoad = False
                 Exit Function
             End If
 
