@@ -68,7 +68,7 @@ Public Class FRM_Cadastro_Bairros
 
         Try
 
-            FormularioProgramaErro = "Cadastro de Motivos de Cancelamento"
+            FormularioProgramaErro = "Cadastro de Bairros"
             ExeProgramaErro = "Mister Chef Principal"
 
             'Limpa os campos da tela
