@@ -196,6 +196,7 @@ Public Class FRM_Cadastro_CFOP
                     ' display the code exactly as typed.
                     For i As Integer = 0 To GridView2.RowCount - 1
                         If GridView2.GetRowCellDisplayText(i, "Código CFOP") = txtCodigo.Text Then
+                            Row = i
                             GridView2.FocusedRowHandle = i
                             Exit For
                         End If
