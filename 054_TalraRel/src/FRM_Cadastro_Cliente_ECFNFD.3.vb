@@ -287,6 +287,7 @@ Partial Public Class FRM_Cadastro_Cliente_ECFNFD
                     If Not ClienteInsertAtualiza() Then
                         Exit Function
                     End If
+                    NewCliente = False
 
                 Else     'se for cliente estava ja cadastrado para alterar
 
