@@ -260,7 +260,10 @@ Partial Public Class FRM_Cadastro_Cliente_Entrega
                 End If
 
             Else
-                AtualizarCliente()
+                If Not AtualizarCliente() Then
+                    Exit Function
+                End If
+                FuncoesDados.ComCLS.Retorno1 = txtCodigo.Text
             End If
             FuncoesDados.ComCLS.NewRegistroCadastrado = FuncoesDados.ComCLS.Retorno1
 
