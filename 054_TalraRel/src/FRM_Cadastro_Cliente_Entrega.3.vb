@@ -341,12 +341,13 @@ Partial Public Class FRM_Cadastro_Cliente_Entrega
     End Sub
 
     ''' <summary>
-    ''' Runs on every repaint, so focus is forced back to CEP, neighbourhood or address each time
-    ''' the form paints while EnderecoFaltaArz is True.
+    ''' Runs on every repaint; the first paint while EnderecoFaltaArz is True moves focus to CEP,
+    ''' neighbourhood or address and clears the flag, so later repaints leave the focus alone.
     ''' </summary>
     Private Sub FRM_Cadastro_Cliente_Entrega_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
             If EnderecoFaltaArz = True Then
+                EnderecoFaltaArz = False
                 If txtEndereco.Enabled = False Then
                     LimpaeFoco(txtCEP, False)
                     Exit Sub
