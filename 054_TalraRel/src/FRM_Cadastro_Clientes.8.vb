@@ -736,6 +736,7 @@ Partial Public Class FRM_Cadastro_Clientes
             tGrande.Dispose()
             Dim ms As New MemoryStream
             tPequeno.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+            If Not pboxFoto.Image Is Nothing Then pboxFoto.Image.Dispose()
             pboxFoto.Image = New Bitmap(tPequeno)
             ms.Dispose()
             tPequeno.Dispose()
