@@ -808,7 +808,7 @@ Partial Public Module FuncoesDados
             End If
 
             ' REGRA 3 - VERIFICANDO O ARRAZAMENTO DE DADOS COM O USUÁRIO ARMAZENADO LOGADO
-            If ComCLS.ChecaDireitoAcesso("RETORNO DE COMODATO", Config.ConfigUsuarioCodigo, "", 1, 1, 0, 1) = False Then
+            If ComCLS.ChecaDireitoAcesso("CADASTRO MIX MODELO", Config.ConfigUsuarioCodigo, "", 1, 1, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, Config.paf_nome)
                 VoltaUsuarioLogado()
                 Exit Function
