@@ -195,7 +195,6 @@ Partial Public Class FRM_Vendas_Transferencias
 
                         Dim cbFracao As Decimal
                         Dim CodAdicionalTerceirização As Integer
-                        Dim GuidAdicionalTerceirização As String
                         Dim ProdutoGeradoEncerramentoId As String
                         Dim ProdutoGeradoEncerramentoCNPJCPF As String
 
@@ -472,7 +471,6 @@ Partial Public Class FRM_Vendas_Transferencias
 
 
                         Dim CodAdicionalTerceirização As Decimal
-                        Dim GuidAdicionalTerceirização As String
                         CodAdicionalTerceirização = Convert.ToDecimal(ComCLS.Retorno1)
                         Dim dsGuidAdicional As DataSet
 
