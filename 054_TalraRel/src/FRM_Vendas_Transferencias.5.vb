@@ -166,8 +166,8 @@ Partial Public Class FRM_Vendas_Transferencias
                     Dim blnRestante As Boolean = Int32.TryParse(dblQuantidade.ToString().Substring(qtdeCasasControle), intRestante)
 
                     ' A partial transfer is allowed only for an item not flagged "1/3" whose
-                    ' remaining quantity is whole. In every other case the row goes back to
-                    ' nothing transferred.
+                    ' remaining quantity is whole; a transfer of zero is always taken. In every
+                    ' other case the row goes back to nothing transferred.
                     If (GridView1.GetRowCellValue(GridView1.FocusedRowHandle, "1/3") = False And intRestante = 0) Or dblQtdeTransferida = 0 Then
                         GridView1.SetRowCellValue(GridView1.FocusedRowHandle, "Quantidade", GridView1.GetRowCellDisplayText(GridView1.FocusedRowHandle, "Quantidade Original"))
                         VerificaAdicionais(dblCodigoAdicional, False, Nothing)
