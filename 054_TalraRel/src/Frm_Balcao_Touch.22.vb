@@ -356,8 +356,7 @@ Partial Public Class Frm_Balcao_Touch
 
                         txtDesconto.Text = FuncoesDados.FormataPreco(CStr(0))
                         ' Total = subtotal2 when positive, else subtotal, + service − discount.
-                        ' Example: 100.00 + 10.00 − 0 =
-                        ' 110.00.
+                        ' Example: 100.00 + 10.00 − 0 = 110.00.
                         txtTotal.Text = FuncoesDados.FormataPreco(IIf(FuncoesDados.C_dblCampo(txtSubtotal2.Text) > 0, FuncoesDados.C_decCampo(txtSubtotal2.Text), FuncoesDados.C_decCampo(txtSubtotal.Text)) + FuncoesDados.C_decCampo(txtServico.Text) - FuncoesDados.C_decCampo(txtDesconto.Text))
                         For i = 0 To lstProduto.Items.Count - 1
                             ' Rows starting with "---" or ">" are skipped. Every other row gets
