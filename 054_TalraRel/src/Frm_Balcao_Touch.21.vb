@@ -65,9 +65,9 @@ Partial Public Class Frm_Balcao_Touch
                 Else
                     ValorServico = CDec(txtServico.Text)
                 End If
-                ' Service is left out of the total for counter sales. The consumption complement
-                ' is added last, e.g. subtotal 100, discount 10, service 9, complement 5 gives
-                ' 104.
+                ' Service is left out of the total for counter and touch contingency sales. The
+                ' consumption complement is added last, e.g. subtotal 100, discount 10, service 9,
+                ' complement 5 gives 104.
                 FRM1.txtTotal.Text = FormataPreco(CDec(txtSubtotal.Text) - CDec(txtDesconto.Text) + CDec(IIf(InStr(ComCLS.FrmVenda, "Balcão") <> 0 Or InStr(ComCLS.FrmVenda, "Contingência Touch") <> 0, "0", ValorServico)) + ValorComplementoConsumo)
                 txtTotal.Text = FRM1.txtTotal.Text
                 FRM1.FrmTroco()
