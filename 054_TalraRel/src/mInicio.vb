@@ -38,7 +38,6 @@ Module mInicio
         leSeguranca(arquivoSeguranca, Nothing)
 
         Dim arqCaminho As String
-        Dim Nome As String
         Arg = Environment.GetCommandLineArgs
         Dim strAppNotificacao As String
 
