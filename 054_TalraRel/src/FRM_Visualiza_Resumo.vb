@@ -181,8 +181,8 @@ Public Class FRM_Visualiza_Resumo
 
                         ' With this setting on, revenue is quantity times price of the
                         ' non-composition products, and guests are the quantities of products
-                        ' flagged for ticket averaging, matched by the outer row's Caixa and
-                        ' Setor.
+                        ' flagged for ticket averaging, matched by the outer row's Caixa, Setor
+                        ' and Gravar em Moviment.
                         comandoOrigem = "INSERT INTO [Visualiza Resumo] " & _
                                        "(" & _
                                        "[Caixa], [Computador], [Setor], [Faturamento], [Pessoas]" & _
