@@ -213,7 +213,6 @@ Public Class FrmRelatoriosPersonalizadosEstoque
 
     Private Sub btnImprime_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnImprime.ItemClick
         Cursor.Current = Cursors.WaitCursor
-        Dim gr As DevExpress.XtraPrinting.BrickGraphics = Nothing
         Try
             Dim printableComponentLink1 As New PrintableComponentLink(New PrintingSystem())
             printableComponentLink1.Component = GridControl2
