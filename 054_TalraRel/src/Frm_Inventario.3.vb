@@ -277,7 +277,6 @@ Partial Public Class FRM_Inventario
                     End If
                 End If
             End If
-            Dim CabecalhoDoc As DevExpress.XtraPrinting.BrickGraphics
             Dim _printing As DevExpress.XtraPrinting.PrintingSystem = New DevExpress.XtraPrinting.PrintingSystem()
             Dim link1 As DevExpress.XtraPrinting.PrintableComponentLink = New DevExpress.XtraPrinting.PrintableComponentLink(_printing)
 
