@@ -448,10 +448,10 @@ Partial Public Class FRM_Abertura_Principal
             If Password Then
                 UsarCLS.ConfigUsuarioNome = Nome
                 UsarCLS.ConfigUsuarioCodigo = Codigo
-            End If
-            If Not Me.Visible Then
-                Me.Show()
-                Timer1.Enabled = True
+                If Not Me.Visible Then
+                    Me.Show()
+                    Timer1.Enabled = True
+                End If
             End If
         End Try
         Return bRetorno
