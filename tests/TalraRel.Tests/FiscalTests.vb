@@ -117,25 +117,42 @@ Public Class FiscalTests
         End Try
     End Sub
 
-    ' A cancelled NF-e's two signed-account charges of one customer, the second saved without a
-    ' credit (Entrada NULL): each gives back its own amount, 50 - 20 from the first entry on and
-    ' 30 from the second on
+    ' An NF-e cancelled from its row whose two signed-account charges of one customer, the second
+    ' saved without a credit (Entrada NULL): each gives back its own amount, 50 - 20 from the
+    ' first entry on and 30 from the second on
     <Fact>
     Public Sub NFeCanceladaEstornaCadaAssinada()
         Const guid As String = "9a0c3e2a-0b6f-4f0e-9d6a-93044000a001"
         Ambiente.Consulta("DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = 93002")
         Ambiente.Consulta("INSERT INTO [Conta Corrente Assinada] ([Código Cliente], [Loja], [Entrada], [Saida], [Saldo], [GuidNfe]) VALUES (93002, 1, 20, 50, 0, '" & guid & "'), (93002, 1, NULL, 30, 0, '" & guid & "')")
         Ambiente.Consulta("UPDATE [Conta Corrente Assinada] SET [N Controle] = [CONTROLE] WHERE [Código Cliente] = 93002")
+        Ambiente.Consulta("DELETE FROM [ECF Log Local] WHERE [nf-e] = 1 AND [coo] = 93044")
+        Ambiente.Consulta("INSERT INTO [ECF Log Local] ([Nº Loja], [DATA MOVIMENTO], [Data/Hora Emissao], [nf-e], [coo], [Num_Serie_NF], [chave_nfe], [Cancelado], [codigo_cliente], [CPF/CNPJ], [Total Documento], [GuidNFe], [TipoNota]) " &
+                          "VALUES (1, CONVERT(date, GETDATE()), GETDATE(), 1, 93044, 1, '35261211222333000181550010000930441000930449', 'N', 93002, '11444777000161', 80, '" & guid & "', 9301)")
         Config.ConfigDataCaixa = Today.ToShortDateString()
         Config.ConfigUsuarioNomeProvisorio = "ADMINISTRADOR"
+        Dim justificativa As New Timer With {.Interval = 200}
+        AddHandler justificativa.Tick, Sub()
+                                           For Each tela In Application.OpenForms.OfType(Of FRM_Cancelamento_NFe)().Where(Function(f) f.Visible).ToList()
+                                               CType(Membro(tela, "txtJustificativa"), TextBox).Text = "cliente desistiu"
+                                               CType(Membro(tela, "btnMenuSeleciona"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                                           Next
+                                       End Sub
+        justificativa.Start()
         Try
-            Using t As New FRM_Consulta_NFe()
-                t.GetType().GetMethod("EstornaAssinada", Flags).Invoke(t, {93044L, 1, "", guid, "CLIENTE DESISTIU"})
-            End Using
+            Tela.Abre(Of FRM_Consulta_NFe)(Sub() Call New FRM_Consulta_NFe().ShowDialog(),
+                Sub(t)
+                    CType(Membro(t, "txtNumNFe"), Control).Text = "93044"
+                    CType(Membro(t, "btFiltrar"), Button).PerformClick()
+                    CType(Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView).FocusedRowHandle = 0
+                    t.GetType().GetMethod("GridView1_DoubleClick", Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                End Sub)
             Dim saldos = Ambiente.Consulta("SELECT [Saldo] FROM [Conta Corrente Assinada] WHERE [Código Cliente] = 93002 ORDER BY [CONTROLE]")
             Assert.Equal(30D, CDec(saldos.Rows(0)(0)))
             Assert.Equal(60D, CDec(saldos.Rows(1)(0)))
         Finally
+            justificativa.Dispose()
+            Ambiente.Consulta("DELETE FROM [ECF Log Local] WHERE [nf-e] = 1 AND [coo] = 93044")
             Ambiente.Consulta("DELETE FROM [Conta Corrente Assinada] WHERE [Código Cliente] = 93002")
         End Try
     End Sub
