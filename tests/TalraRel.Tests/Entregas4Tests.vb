@@ -163,7 +163,7 @@ Public Class Entregas4Tests
                 CType(Tela.Membro(t, "txtDataAgenda"), DevExpress.XtraEditors.DateEdit).DateTime = Today.AddDays(1).AddHours(10)
                 CType(Tela.Membro(t, "cbFormaPgto"), ComboBox).SelectedIndex = 0
                 CType(Tela.Membro(t, "txtValor"), Control).Text = "150,00"
-                GetType(FRM_Vendas_Entrega_EP_Agendamento).GetMethod("AdicionaPgtoGrid", Tela.Flags).Invoke(t, Nothing)
+                GetType(FRM_Vendas_Entrega_EP_Agendamento).GetMethod("txtValor_KeyDown", Tela.Flags).Invoke(t, {Tela.Membro(t, "txtValor"), New KeyEventArgs(Keys.Enter)})
             End Sub)
         Assert.Equal({"O valor escolhido já ultrapassa o valor do pedido !"}, mensagens)
         Assert.False(agendado)
