@@ -161,17 +161,10 @@ FimCancela:
                 ' counter and table; that row is removed before the note text.
                 If Not BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, "DELETE FROM [Vendas Especiais] WHERE [Código Produto] = " & C_numCampo(CodigoCondimento) & " AND [Contador Inteiros] = " & C_numCampo(itemCount) & " AND [Mesa] = " & C_numCampo(Mesa)) Then ok = False : GoTo Fim1
             End If
-            If ComADD = True Or ((Not C_dblCampo(CodigoCondimento) = 0) = True) Or (C_dblCampo(itemCount) < C_dblCampo(ItemContadorLast(Controle, False))) Then
-                Cmd = "Execute Produto_Seleciona_Observacao "
-                Cmd += C_numCampo(Mesa)
-                Cmd += "," & C_numCampo(itemCount)
-                Cmd += "," & C_numCampo(itemCod)
-            Else
-                Cmd = "Execute Produto_Seleciona_Observacao "
-                Cmd += C_numCampo(Mesa)
-                Cmd += "," & C_numCampo(itemCount)
-                Cmd += "," & C_numCampo(itemCod)
-            End If
+            Cmd = "Execute Produto_Seleciona_Observacao "
+            Cmd += C_numCampo(Mesa)
+            Cmd += "," & C_numCampo(itemCount)
+            Cmd += "," & C_numCampo(itemCod)
             If ComCLS.CampoOptional(Config.ConexaoDados, Cmd, , , "Observação") = False Then ok = False : GoTo Fim1
             If ComADD = True Then
                 itemCondimento += Space(1)
