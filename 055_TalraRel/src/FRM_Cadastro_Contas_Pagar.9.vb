@@ -9,6 +9,7 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
         Dim FIMdata As Date
         Dim modalidade As String
         Dim INICIOdata As Date
+        Dim BASEdata As Date
 
         fazerCopia = False
 
@@ -35,10 +36,12 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
             ' first due date is a month from now.
             If Trim(txtDataVcto.Text) = "" Then
                 INICIOdata = Now.Date
-                FIMdata = DateAdd(DateInterval.Month, 1, Now)
+                BASEdata = Now
+                FIMdata = DateAdd(DateInterval.Month, 1, BASEdata)
             Else
                 If Trim(txtDataEmissao.Text) = "" Then INICIOdata = Now.Date Else INICIOdata = CDate(txtDataEmissao.Text)
-                FIMdata = DateAdd(DateInterval.Month, 1, CDate(txtDataVcto.Text))
+                BASEdata = CDate(txtDataVcto.Text)
+                FIMdata = DateAdd(DateInterval.Month, 1, BASEdata)
             End If
 
             dsMultiploPgto = New DataSet
@@ -56,9 +59,9 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
             For index As Integer = 1 To CInt(UsarCLS.RespostaInputBox)
                 addRowList(CStr(FIMdata), C_moneyCampo(txtValor.Text), CStr(txtDocumento.Text), CStr(txtHistorico.Text), CStr(INICIOdata))
                 ' Each copy falls due one month after the last. Due 15/01 with 3 copies gives
-                ' 15/02, 15/03 and 15/04. From 31/01, DateAdd gives 28/02, and the day then stays
-                ' 28 (28/03 and so on).
-                FIMdata = DateAdd(DateInterval.Month, 1, FIMdata)
+                ' 15/02, 15/03 and 15/04. Each date is counted from the original due date, so from
+                ' 31/01 this gives 28/02, then 31/03 and so on.
+                FIMdata = DateAdd(DateInterval.Month, index + 1, BASEdata)
             Next
 
             ' If the review screen returns False, nothing is inserted and the function still
