@@ -556,9 +556,9 @@ Partial Public Class FRM_Cadastro_Desconto
                 Return True
             End If
 
+            ValidaSubgrupoALL()
             FrmClear() '  atualiza 
             FuncoesDados.LimpaGridControl(GridControl2)
-            ValidaSubgrupoALL()
             Return True
 
 
