@@ -33,13 +33,13 @@ Partial Public Class FRM_Cadastro_Funcionarios
 
             cbMaoTouch.SelectedIndex = 0
 
-            frmClear()
-
             YesGravando = False
 
             If PreencheComboBox(cbEstado, "SELECT [Codigo IBGE] as 'Codigo', [Sigla UF] as 'Sigla' FROM [IBGE UF] order by [Sigla UF] asc", "Sigla", "Codigo") = False Then
                 Return False
             End If
+
+            frmClear()
 
             If UsarCLS.TemWEB Then
                 Return True
