@@ -653,7 +653,7 @@ Partial Public Class FRM_Cadastro_Grupo_Subgrupo
 
             Dim Sql As String
 
-            Sql = "SELECT [Ordem] FROM [Grupo Subgrupo] WHERE [Ordem] = " & txtOrdem.Text
+            Sql = "SELECT [Ordem] FROM [Grupo Subgrupo] WHERE [Ordem] = " & crtNumero(txtOrdem.Text)
 
             If chkGrupo.Checked Then
 
