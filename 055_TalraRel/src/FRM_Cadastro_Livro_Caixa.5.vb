@@ -48,14 +48,14 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
                     ' The date 01/01/1900 is treated as "no date", so the editor is cleared
                     ' instead of showing that date.
                     If DS.Tables(0).Rows(0).Item("Data Lançamento") = "01/01/1900" Then
-                        txtDataLancamento.DateTime = ""
+                        txtDataLancamento.DateTime = Nothing
                     Else
                         txtDataLancamento.DateTime = Convert.ToDateTime(DS.Tables(0).Rows(0).Item("Data Lançamento")).ToShortDateString()
                     End If
                 End If
                 If Not IsDBNull(DS.Tables(0).Rows(0).Item("Data Emissão")) Then
                     If DS.Tables(0).Rows(0).Item("Data Emissão") = "01/01/1900" Then
-                        txtDataEmissao.DateTime = ""
+                        txtDataEmissao.DateTime = Nothing
                     Else
                         txtDataEmissao.DateTime = Convert.ToDateTime(DS.Tables(0).Rows(0).Item("Data Emissão")).ToShortDateString()
                     End If
