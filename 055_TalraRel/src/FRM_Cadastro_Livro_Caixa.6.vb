@@ -130,7 +130,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             MontaMsgBox("Operação realizada com sucesso !", 1, UsarCLS.paf_nome)
 
             If Not BtGravaRegistro(True) Then
-                Resp = True
+                Resp = False
                 Return Resp
             End If
 
