@@ -174,8 +174,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa_Formas_Pgto
 #Region "Métodos de Limpeza"
 
     ''' <summary>
-    ''' Clears only the code, name and account fields. cbContaDeposito and txtOperador keep their
-    ''' previous values.
+    ''' Clears the code, name, account, deposit account and operator fields.
     ''' </summary>
     Private Sub LimpaTxtTela()
         Try
@@ -185,6 +184,9 @@ Partial Public Class FRM_Cadastro_Livro_Caixa_Formas_Pgto
             Me.cbPagamento.Text = ""
             Me.txtPlanoContas1.Text = ""
             Me.txtPlanoContas2.Text = ""
+
+            Me.cbContaDeposito.SelectedIndex = -1
+            Me.txtOperador.Text = ""
 
         Catch ex As Exception
         End Try
