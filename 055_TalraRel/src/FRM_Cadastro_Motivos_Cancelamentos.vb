@@ -224,7 +224,7 @@ Partial Public Class FRM_Cadastro_Motivos_Cancelamentos
             If UsarCLS.TemWEB = True Then
                 ' Web mode empties the grid instead of reloading it.
                 GridControl2.DataSource = Nothing
-                Return aRetorn
+                Return True
             Else
 
                 If ModoCarregamentoGrade() = False Then
