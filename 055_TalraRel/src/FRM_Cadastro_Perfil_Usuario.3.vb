@@ -105,6 +105,7 @@ Partial Public Class FRM_Cadastro_Perfil_Usuario
             ' web mode the screen is only cleared.
             If UsarCLS.TemWEB = False Then
 
+                Row = GridView2.FocusedRowHandle
                 Continua = ModoCarregamentoGrade()
                 If Not Continua Then
                     BotaoExcluir = False
@@ -114,8 +115,8 @@ Partial Public Class FRM_Cadastro_Perfil_Usuario
                 If GridView2.RowCount <> 0 Then
 
                     Dim Cod As Object
-                    ' Row is a Double used as a grid row handle. It is only reloaded from the grid
-                    ' in the navigation routines and SelecionaLinhaGrid.
+                    ' Row is a Double used as a grid row handle. It is reloaded from the grid in
+                    ' the navigation routines, SelecionaLinhaGrid and just before the list reload.
                     Cod = GridView2.GetRowCellDisplayText(Row, "Contador")
                     ' Row still holds the position that was focused before the delete, so the row
                     ' now at that position gets selected. If the last row was deleted, that
