@@ -324,9 +324,9 @@ Partial Public Class FRM_Cadastro_Plano_Contas
             ' An empty expected percentage is saved as 0, not rejected.
             If SeVazio(txtEsperado.Text) = True Then txtEsperado.Text = "0"
 
-            ' Any value above 0 and up to 2 passes this range check, so the plan number must be 1
-            ' or 2 only as far as CDbl2 yields one of those values.
-            If CDbl2(txt1ou2.Text) <= 0 Or CDbl2(txt1ou2.Text) > 2 Then
+            ' Only a value that CDbl2 yields as exactly 1 or 2 passes this check, so the plan
+            ' number must be 1 or 2.
+            If CDbl2(txt1ou2.Text) <> 1 And CDbl2(txt1ou2.Text) <> 2 Then
                 MsgBox("Numero do plano deve ser 1 ou 2 !", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
                 EmBranco(txt1ou2)
                 LimpaeFoco(txt1ou2)
