@@ -493,7 +493,7 @@ Partial Public Class FRM_Cadastro_Portaria
             End If
 
             txtNome.Text = util.UsarCLS.Retorno1
-            chkCobrarConsumacao.Checked = CBool(util.UsarCLS.Retorno3)
+            chkCobrarConsumacao.Checked = util.CBool2(util.UsarCLS.Retorno3)
 
             ' The cover-charge flag from the card record is locked. FrmDisabled uses this to skip
             ' the checkbox when it picks where focus goes.
@@ -545,6 +545,7 @@ Partial Public Class FRM_Cadastro_Portaria
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            util.LimpaeFoco(txtCartao, True)
         End Try
     End Function
 
