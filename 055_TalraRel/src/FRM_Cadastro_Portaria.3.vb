@@ -196,9 +196,13 @@ Partial Public Class FRM_Cadastro_Portaria
                 If UsarCLS.Config_Cartao_Cadastrar_Clientes_Mala_Direta Or UsarCLS.Config_Cartao_Pre_Pago Then
                     If UsarCLS.ClientePortariaInsert(UsarCLS.ConexaoDados, txtNome.Text, PBarraOperador.Text, txtDDD.Text, txtTelefone.Text, txtEmail.Text, _
                     txtRG.Text, txtNascimento.Text, True, chkHomem.Checked, UsarCLS.ConfigLoja) Then
-                        ' The new customer code is kept here because txtFidelidade stays empty for
-                        ' new customers.
+                        ' The new customer code is kept here and in txtFidelidade, so a later save
+                        ' of the same form updates this customer. Its TextChanged handler, which
+                        ' clears the customer fields, is held off meanwhile.
                         txtFidelidadeCopia.Text = UsarCLS.Retorno1
+                        RemoveHandler txtFidelidade.TextChanged, AddressOf txtFidelidade_TextChanged
+                        txtFidelidade.Text = UsarCLS.Retorno1
+                        AddHandler txtFidelidade.TextChanged, AddressOf txtFidelidade_TextChanged
                     Else
                         CartaoFinaliza = False
                         Exit Function
