@@ -163,9 +163,9 @@ Loop1:
                 Return False
             End If
 
-            Dim X As Byte
-            X = Dr(Campo1)
-            Dim ms As New System.IO.MemoryStream(CInt(X))
+            Dim X As Byte()
+            X = CType(Dr(Campo1), Byte())
+            Dim ms As New System.IO.MemoryStream(X)
             pboxFoto.Image = System.Drawing.Image.FromStream(ms)
 
             Return True
@@ -296,7 +296,7 @@ Loop1:
                 Return False
             End If
 
-            If Not UsarCLS.DesbloqueiaCliente(UsarCLS.ConexaoDados, txtFidelidade.Text, False, "", UsarCLS.ConfigUsuarioNomeProvisorio, UsarCLS.ConfigLoja) Then
+            If Not UsarCLS.DesbloqueiaCliente(UsarCLS.ConexaoDados, ArmazenaCodigo, False, "", UsarCLS.ConfigUsuarioNomeProvisorio, UsarCLS.ConfigLoja) Then
                 Return False
             End If
 
