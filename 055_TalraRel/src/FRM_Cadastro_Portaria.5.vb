@@ -28,7 +28,7 @@ Partial Public Class FRM_Cadastro_Portaria
 
         Try
             Me.Cursor = Cursors.WaitCursor
-            VsTwain1.Dispose()
+            VsTwain1.StopDevice()
 
             ' If the device does not start or no source is chosen, nothing is captured and no
             ' message is shown.
@@ -80,6 +80,7 @@ Partial Public Class FRM_Cadastro_Portaria
             Next
 
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
