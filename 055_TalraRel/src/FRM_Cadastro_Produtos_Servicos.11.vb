@@ -270,12 +270,12 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                     ' there.
                     If Not UsarCLS.CampoOptional(UsarCLS.ConexaoDados, "SELECT [Nome Produto] 'Produto' FROM Estoque WHERE [Código Produto] = " & C_numCampo(txtCodigoProduto.Text, False) & " AND [Loja] = " & C_numCampo(DS_Loja.Tables(0).Rows(j).Item("Código Loja")), UsarCLS.TemWEB, False, "Produto") = Nothing Then
 
-                        ' The SET clause is built only once, on the first store that already has
-                        ' the product, and Atualizou doubles as the marker that it exists. Every
-                        ' later store reuses the same text and only the WHERE part changes, so any
-                        ' value computed inside this block, such as the Mais Vendidos order
-                        ' number, comes from that first store.
-                        If Not Atualizou Then
+                        ' The SET clause is built on the first store that already has the
+                        ' product, and Atualizou doubles as the marker that it exists. Later
+                        ' stores reuse the same text and only the WHERE part changes, except when
+                        ' Mais Vendido is checked: then the clause is rebuilt for each store, so
+                        ' the flag check and order number come from that store.
+                        If Not Atualizou OrElse chkMaisVendido.Checked Then
                             STR_SQL = "UPDATE [Estoque] SET  "
 
                             ' Each field is copied only when its key under Produto reads "1". The
