@@ -410,7 +410,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 FuncoesDados.EmBranco(txtQuantidadeEstoque)
                 Exit Function
             End If
-            If txtFator.Text <> "" Then 'quando tem fator
+            If txtFator.Text <> "" AndAlso Util.Numero.c_double(txtFator.Text) <> 0 Then 'quando tem fator
                 txtQuantidadeEstoque.Text = Util.Numero.c_double(txtEstoque.Text) / Util.Numero.c_double(txtFator.Text)
                 CalculaQtdeCompra = True
                 Exit Function
