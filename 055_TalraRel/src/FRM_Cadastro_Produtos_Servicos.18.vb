@@ -92,10 +92,11 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
     End Sub
 
     Private Sub PbMenuCopiarEstoqueLoja_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuCopiarEstoqueLoja.Click
-        ' Errors from the copy are swallowed, so a failed copy shows the user no message.
+        ' Errors from the copy are reported to the user in a message.
         Try
             CopyEstoque()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
