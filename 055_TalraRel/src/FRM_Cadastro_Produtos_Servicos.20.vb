@@ -23,7 +23,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 ' Outside web mode the product is reloaded so the form shows the recalculated
                 ' cost. In web mode the grid and form are cleared instead.
                 If Not usarCls.TemWEB Then
-                    SelecionaRegistro(GridView2.GetRowCellDisplayText(GridView1.FocusedRowHandle, "Código Produto"), False)
+                    SelecionaRegistro(GridView2.GetRowCellDisplayText(GridView2.FocusedRowHandle, "Código Produto"), False)
                 Else
                     GridControl2.DataSource = Nothing
                     FrmErase()
