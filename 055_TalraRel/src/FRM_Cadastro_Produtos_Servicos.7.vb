@@ -599,7 +599,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
         Me.ColQuantidade.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.True
         Me.ColQuantidade.OptionsColumn.ReadOnly = True
         Me.ColQuantidade.OptionsFilter.AllowFilter = False
-        Me.ColQuantidade.SummaryItem.DisplayFormat = "{0:n2}"
+        Me.ColQuantidade.SummaryItem.DisplayFormat = "{0:n3}"
         Me.ColQuantidade.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
         Me.ColQuantidade.Visible = True
         Me.ColQuantidade.VisibleIndex = 1
