@@ -274,6 +274,7 @@ Partial Public Class FRM_Cadastro_Ruas
             If UsarCLS.TemWEB = True Then
                 ' In web mode the grid is emptied instead of reloaded.
                 GridControl2.DataSource = Nothing
+                FinalizaGravacao = True
                 Exit Function
             End If
             ' ---------------------------------------
@@ -282,6 +283,8 @@ Partial Public Class FRM_Cadastro_Ruas
                 FinalizaGravacao = False
                 Exit Function
             End If
+
+            FinalizaGravacao = True
 
             If GridView2.RowCount = 0 Then Exit Function
 
