@@ -97,6 +97,7 @@ Partial Public Class FRM_Cadastro_Ruas
         Try
             ' Return slots are cleared so a value left by an earlier pick cannot land in the
             ' delivery fee.
+            UsarCLS.Retorno1 = ""
             UsarCLS.Retorno2 = ""
             UsarCLS.Retorno3 = ""
             UsarCLS.Retorno4 = ""
