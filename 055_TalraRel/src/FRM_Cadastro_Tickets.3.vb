@@ -59,9 +59,9 @@ Partial Public Class FRM_Cadastro_Tickets
                         ' becomes 3.
                         Row = GridView2.RowCount - 1
                         CodigoSelecionado = GridView2.GetRowCellDisplayText(CInt(Row), "Código Ticket")
-                        GridView2.FocusedRowHandle = CInt(Row)
                     End If
                     SelecionaRegistro(CStr(CodigoSelecionado), False)
+                    GridView2.FocusedRowHandle = CInt(Row)
                 Else
                     ' The last record is gone, so the fields are cleared rather than left showing
                     ' deleted data.
