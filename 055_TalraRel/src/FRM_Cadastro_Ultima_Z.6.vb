@@ -276,6 +276,7 @@ Partial Public Class FRM_Cadastro_Ultima_Z
                     varID = GridView2.GetRowCellDisplayText(arzRow, "ID")
                     GridView2.FocusedRowHandle = arzRow
                 End If
+                GridView2.FocusedRowHandle = arzRow
                 If Not SelecionaRegistro(varID, False) Then Return False
                 LimpaeFoco(txtBuscaRapida, False)
             End If
