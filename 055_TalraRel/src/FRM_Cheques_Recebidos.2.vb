@@ -326,7 +326,7 @@ Partial Public Class FRM_Cheques_Recebidos
             footerPageArea.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             Dim hf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footerPageArea)
             Figura = PictureBox1.Image
-            link.PageHeaderFooter = current
+            link.PageHeaderFooter = hf
             link.Margins.Bottom = 70
             ' The top margin leaves room for the header area drawn by Link_CreatePageHeaderArea.
             link.Margins.Top = 110
