@@ -198,7 +198,11 @@ Partial Public Class FRM_Compras_Seleciona_Produto
         Try
             ' Editing the reference clears the product code and all product data but keeps the
             ' reference text, so data from an earlier lookup never stays next to a new reference.
-            If FrmOpen = False Then FrmEraseProduto(False, True)
+            If FrmOpen = False Then
+                FrmOpen = True
+                FrmEraseProduto(False, True)
+                FrmOpen = False
+            End If
 
         Catch ex As Exception
         End Try
@@ -224,7 +228,11 @@ Partial Public Class FRM_Compras_Seleciona_Produto
         Try
             ' Editing the product code likewise keeps its own text and clears the reference and
             ' all product data.
-            If FrmOpen = False Then FrmEraseProduto(True, False)
+            If FrmOpen = False Then
+                FrmOpen = True
+                FrmEraseProduto(True, False)
+                FrmOpen = False
+            End If
 
         Catch ex As Exception
         End Try
