@@ -279,7 +279,7 @@ Partial Public Class FRM_Conciliacao_Caixa
                 ' recorded as 650,00. The SANGRIA DINHEIRO rows are still inserted on their own.
                 If CBool(GridView2.GetRowCellValue(intLinhas, "Tipo Pagamento") = "DINHEIRO") And CBool(SomouSangria = False) Then
                     SomouSangria = True
-                    ValorApurado = CStr(CDbl(GridView2.GetRowCellDisplayText(intLinhas, "Valor Apurado")) + CDbl2(Sangria))
+                    ValorApurado = CStr(CDbl2(GridView2.GetRowCellDisplayText(intLinhas, "Valor Apurado")) + CDbl2(Sangria))
                 Else
                     ValorApurado = GridView2.GetRowCellDisplayText(intLinhas, "Valor Apurado")
                 End If
