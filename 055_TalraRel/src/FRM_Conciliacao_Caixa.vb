@@ -456,10 +456,10 @@ Partial Public Class FRM_Conciliacao_Caixa
         Try
 
             ' Difference is bank value minus counted value, the same formula the query uses for
-            ' Diferença; e.g. 150,00 - 120,00 = 30,00. Row serves both as a grid row handle and as
-            ' an index into dsPgto, so the two match only while the view keeps table order. On any
+            ' Diferença; e.g. 150,00 - 120,00 = 30,00. Row is a grid row handle, and the data row
+            ' behind it is taken from the view, so sorting or filtering does not matter. On any
             ' error this returns False with no message.
-            dsPgto.Tables(0).Rows(Row).Item("Diferença") = (CDbl2(Me.GridView2.GetRowCellDisplayText(Row, "Valor Banco Dados")) - CDbl2(Me.GridView2.GetRowCellDisplayText(Row, "Valor Apurado")))
+            Me.GridView2.GetDataRow(Row).Item("Diferença") = (CDbl2(Me.GridView2.GetRowCellDisplayText(Row, "Valor Banco Dados")) - CDbl2(Me.GridView2.GetRowCellDisplayText(Row, "Valor Apurado")))
 
             CalculaDiferenca = True
         Catch ex As Exception
