@@ -301,7 +301,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
             ' The transactions and balance are loaded after the limit is set, because FrmCarrega
             ' reads the limit from txtLimite.
             If FrmCarrega() Then Return True
-            Return True
+            Return False
         Catch ex As Exception : MsgBox(ex.Message)
         Finally : Me.Cursor = Cursors.Default
         End Try
