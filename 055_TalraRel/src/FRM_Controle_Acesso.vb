@@ -159,7 +159,7 @@ Public Class FRM_Controle_Acesso
 
             'Deixa a linha selecionada no gridview o Foco
             Try
-                GridView2.FocusedRowHandle = CInt(FocusLinha)
+                GridView1.FocusedRowHandle = CInt(FocusLinha)
             Catch ex As Exception
 
             End Try
