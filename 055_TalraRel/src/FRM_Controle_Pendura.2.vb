@@ -296,7 +296,7 @@ Partial Public Class FRM_Controle_Pendura
                 ' With several matches the search screen is shown instead. A pick there reloads
                 ' the customer by code through SelecionaRegistro, so nothing more is filled here
                 ' and True is returned.
-                TelaPesquisa(txtTelefone.Text)
+                TelaPesquisa(If(PesquisarPor = "Telefone", TextoPesquisa_2, ""))
                 SelecionaRegistro = True
                 Exit Function
             End If
