@@ -1435,7 +1435,7 @@ Partial Public Class FRM_Cotacao_Preco
         'PbMenuMarcarTodasLojas
         '
         Me.PbMenuMarcarTodasLojas.Index = 6
-        Me.PbMenuMarcarTodasLojas.Shortcut = System.Windows.Forms.Shortcut.F3
+        Me.PbMenuMarcarTodasLojas.Shortcut = System.Windows.Forms.Shortcut.None
         Me.PbMenuMarcarTodasLojas.Text = "Marcar Todas as Lojas"
         '
         'PbMenuOperacoesEnviarCotacaoSite
@@ -2215,7 +2215,7 @@ Partial Public Class FRM_Cotacao_Preco
         'PbMenuCadastroGrupoSubgrupo
         '
         Me.PbMenuCadastroGrupoSubgrupo.Index = 4
-        Me.PbMenuCadastroGrupoSubgrupo.Shortcut = System.Windows.Forms.Shortcut.CtrlG
+        Me.PbMenuCadastroGrupoSubgrupo.Shortcut = System.Windows.Forms.Shortcut.None
         Me.PbMenuCadastroGrupoSubgrupo.SidebarImage = CType(resources.GetObject("PbMenuCadastroGrupoSubgrupo.SidebarImage"), System.Drawing.Image)
         Me.PbMenuCadastroGrupoSubgrupo.Text = "Grupos / Subgrupos"
         '
