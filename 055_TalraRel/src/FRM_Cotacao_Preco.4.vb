@@ -154,7 +154,7 @@ Partial Public Class FRM_Cotacao_Preco
             ' check above.
             If cbFornecedor1.SelectedValue = cbFornecedor2.SelectedValue Then
                 If cbFornecedor1.Items.Count > 1 Then
-                    cbFornecedor1.SelectedIndex = cbFornecedor1.SelectedIndex + 1
+                    cbFornecedor1.SelectedIndex = (cbFornecedor1.SelectedIndex + 1) Mod cbFornecedor1.Items.Count
                 Else
 
                     MontaMsgBox("O único fornecedor cadastrado ja está escolhido!", 2, UsarCLS.paf_nome)
@@ -164,7 +164,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             If cbFornecedor1.SelectedValue = cbFornecedor3.SelectedValue Then
                 If cbFornecedor1.Items.Count > 2 Then
-                    cbFornecedor1.SelectedIndex = cbFornecedor1.SelectedIndex + 1
+                    cbFornecedor1.SelectedIndex = (cbFornecedor1.SelectedIndex + 1) Mod cbFornecedor1.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, UsarCLS.paf_nome)
                     chkFornecedor1.Checked = False
@@ -173,7 +173,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             If cbFornecedor1.SelectedValue = cbFornecedor4.SelectedValue Then
                 If cbFornecedor1.Items.Count > 3 Then
-                    cbFornecedor1.SelectedValue = cbFornecedor1.SelectedValue + 1
+                    cbFornecedor1.SelectedIndex = (cbFornecedor1.SelectedIndex + 1) Mod cbFornecedor1.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, UsarCLS.paf_nome)
                     chkFornecedor1.Checked = False
@@ -194,7 +194,7 @@ Partial Public Class FRM_Cotacao_Preco
         Try
             If cbFornecedor2.SelectedValue = cbFornecedor1.SelectedValue Then
                 If cbFornecedor2.Items.Count > 1 Then
-                    cbFornecedor2.SelectedIndex = cbFornecedor2.SelectedIndex + 1
+                    cbFornecedor2.SelectedIndex = (cbFornecedor2.SelectedIndex + 1) Mod cbFornecedor2.Items.Count
                 Else
                     MontaMsgBox("O único fornecedor cadastrado ja está escolhido!", 2, UsarCLS.paf_nome)
                     chkFornecedor2.Checked = False
@@ -203,7 +203,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             If cbFornecedor2.SelectedValue = cbFornecedor3.SelectedValue Then
                 If cbFornecedor2.Items.Count > 2 Then
-                    cbFornecedor2.SelectedValue = cbFornecedor2.SelectedValue + 1
+                    cbFornecedor2.SelectedIndex = (cbFornecedor2.SelectedIndex + 1) Mod cbFornecedor2.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, UsarCLS.paf_nome)
                     chkFornecedor2.Checked = False
@@ -211,7 +211,7 @@ Partial Public Class FRM_Cotacao_Preco
             End If
             If cbFornecedor2.SelectedValue = cbFornecedor4.SelectedValue Then
                 If cbFornecedor2.Items.Count > 3 Then
-                    cbFornecedor2.SelectedValue = cbFornecedor2.SelectedValue + 1
+                    cbFornecedor2.SelectedIndex = (cbFornecedor2.SelectedIndex + 1) Mod cbFornecedor2.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, UsarCLS.paf_nome)
                     chkFornecedor2.Checked = False
@@ -230,7 +230,7 @@ Partial Public Class FRM_Cotacao_Preco
         Try
             If cbFornecedor3.SelectedValue = cbFornecedor1.SelectedValue Then
                 If cbFornecedor3.Items.Count > 1 Then
-                    cbFornecedor3.SelectedValue = cbFornecedor3.SelectedValue + 1
+                    cbFornecedor3.SelectedIndex = (cbFornecedor3.SelectedIndex + 1) Mod cbFornecedor3.Items.Count
                 Else
                     MontaMsgBox("O único fornecedor cadastrado ja está escolhido!", 2, UsarCLS.paf_nome)
                     chkFornecedor3.Checked = False
@@ -239,7 +239,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             If cbFornecedor3.SelectedValue = cbFornecedor2.SelectedValue Then
                 If cbFornecedor3.Items.Count > 2 Then
-                    cbFornecedor3.SelectedValue = cbFornecedor3.SelectedValue + 1
+                    cbFornecedor3.SelectedIndex = (cbFornecedor3.SelectedIndex + 1) Mod cbFornecedor3.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, UsarCLS.paf_nome)
                     chkFornecedor3.Checked = False
@@ -247,7 +247,7 @@ Partial Public Class FRM_Cotacao_Preco
             End If
             If cbFornecedor3.SelectedValue = cbFornecedor4.SelectedValue Then
                 If cbFornecedor3.Items.Count > 3 Then
-                    cbFornecedor3.SelectedValue = cbFornecedor3.SelectedValue + 1
+                    cbFornecedor3.SelectedIndex = (cbFornecedor3.SelectedIndex + 1) Mod cbFornecedor3.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, UsarCLS.paf_nome)
                     chkFornecedor3.Checked = False
@@ -266,7 +266,7 @@ Partial Public Class FRM_Cotacao_Preco
         Try
             If cbFornecedor4.SelectedValue = cbFornecedor1.SelectedValue Then
                 If cbFornecedor4.Items.Count > 1 Then
-                    cbFornecedor4.SelectedValue = cbFornecedor4.SelectedValue + 1
+                    cbFornecedor4.SelectedIndex = (cbFornecedor4.SelectedIndex + 1) Mod cbFornecedor4.Items.Count
                 Else
 
                     MontaMsgBox("O único fornecedor cadastrado ja está escolhido!", 2, UsarCLS.paf_nome)
@@ -276,7 +276,7 @@ Partial Public Class FRM_Cotacao_Preco
 
             If cbFornecedor4.SelectedValue = cbFornecedor2.SelectedValue Then
                 If cbFornecedor4.Items.Count > 2 Then
-                    cbFornecedor4.SelectedValue = cbFornecedor4.SelectedValue + 1
+                    cbFornecedor4.SelectedIndex = (cbFornecedor4.SelectedIndex + 1) Mod cbFornecedor4.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, UsarCLS.paf_nome)
                     chkFornecedor4.Checked = False
@@ -284,7 +284,7 @@ Partial Public Class FRM_Cotacao_Preco
             End If
             If cbFornecedor4.SelectedValue = cbFornecedor3.SelectedValue Then
                 If cbFornecedor4.Items.Count > 3 Then
-                    cbFornecedor4.SelectedValue = cbFornecedor4.SelectedValue + 1
+                    cbFornecedor4.SelectedIndex = (cbFornecedor4.SelectedIndex + 1) Mod cbFornecedor4.Items.Count
                 Else
                     MontaMsgBox("Os fornecedores cadastrados ja estão escolhidos!", 2, UsarCLS.paf_nome)
                     chkFornecedor4.Checked = False
