@@ -300,10 +300,10 @@ Partial Public Class FRM_Cotacao_Preco
                 ' sending.
                 GridView2.ExportToExcel("C:\Ms\MisterChefNet\Relatorios\PedidoCompra" & NumeroPedido & ".xls")
                 If CBool(UsarCLS.Config_Compras_Enviar_Email_Fornecedor) Then
-                    ' If the lookup fails, the function returns False even though the order is
-                    ' already saved, printed and exported, and no success message is shown.
+                    ' If the lookup fails, sending is skipped. The order is already saved, printed
+                    ' and exported, so success is still reported.
                     If UsarCLS.ProcuraCampoBD("e-mail", "", UsarCLS.ConexaoDados, "SELECT [e-mail] FROM Fornecedores WHERE [Código Fornecedor] = " & ComboFornecedor.SelectedValue, UsarCLS.TemWEB) = False Then
-                        Exit Function
+                        GoTo UmaTentativa
                     End If
                     ' With no e-mail on file, the user is asked for one. A blank answer skips
                     ' sending but still reports success and returns True.
@@ -336,6 +336,7 @@ UmaTentativa:
     End Function
 
     Private Sub CancelaPedidosCompra()
+        UsarCLS.RotinaErro = "CancelaPedidosCompra"
         Try
             EscondeExibeColunasImpressao(True, True, True, True, True, True, "", False, True, True, True)
             Dim i As Integer
@@ -358,6 +359,8 @@ UmaTentativa:
             DesagrupaFornecedor()
             OrdenacaoOriginal(True)
         Catch ex As Exception
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
