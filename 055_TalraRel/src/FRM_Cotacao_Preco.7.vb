@@ -189,7 +189,7 @@ Partial Public Class FRM_Cotacao_Preco
             ' Rows without a winning supplier are removed only after the user agrees to drop them.
             ' A No answer returns before anything is removed.
             If FornecedoresOK Then
-                For Linha = 0 To GridView2.DataRowCount - 1
+                For Linha = GridView2.DataRowCount - 1 To 0 Step -1
                     If GridView2.GetRowCellDisplayText(Linha, "Fornecedor") = "" Then
                         RemoveItem(Linha)
                     End If
@@ -637,7 +637,7 @@ Partial Public Class FRM_Cotacao_Preco
     ''' <summary>
     ''' Keeps the first of any repeated supplier names and unchecks the later slots. For example,
     ''' with slot 1 = A, slot 2 = B and slot 3 = A, slot 3 is unchecked. The comparison uses the
-    ''' combo text and does not look at whether the earlier slot is checked. On an exception the
+    ''' combo text and only counts earlier slots that are checked. On an exception the
     ''' result stays False, and the caller stops.
     ''' </summary>
     Private Function TiraFornecedorIgual() As Boolean
@@ -646,15 +646,15 @@ Partial Public Class FRM_Cotacao_Preco
 
             TiraFornecedorIgual = False
 
-            If cbFornecedor2.Text = cbFornecedor1.Text Then chkFornecedor2.Checked = False
+            If chkFornecedor1.Checked AndAlso cbFornecedor2.Text = cbFornecedor1.Text Then chkFornecedor2.Checked = False
 
 
-            If cbFornecedor3.Text = cbFornecedor1.Text Or _
-                cbFornecedor3.Text = cbFornecedor2.Text Then chkFornecedor3.Checked = False
+            If (chkFornecedor1.Checked AndAlso cbFornecedor3.Text = cbFornecedor1.Text) Or _
+                (chkFornecedor2.Checked AndAlso cbFornecedor3.Text = cbFornecedor2.Text) Then chkFornecedor3.Checked = False
 
-            If cbFornecedor4.Text = cbFornecedor1.Text Or _
-                cbFornecedor4.Text = cbFornecedor2.Text Or _
-                cbFornecedor4.Text = cbFornecedor3.Text Then chkFornecedor4.Checked = False
+            If (chkFornecedor1.Checked AndAlso cbFornecedor4.Text = cbFornecedor1.Text) Or _
+                (chkFornecedor2.Checked AndAlso cbFornecedor4.Text = cbFornecedor2.Text) Or _
+                (chkFornecedor3.Checked AndAlso cbFornecedor4.Text = cbFornecedor3.Text) Then chkFornecedor4.Checked = False
 
             Return True
 
