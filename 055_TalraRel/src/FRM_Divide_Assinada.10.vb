@@ -153,7 +153,7 @@ Partial Public Class FRM_Divide_Assinada
     ''' </summary>
     Private Function CalculaTotalDigitado() As Boolean
         CalculaTotalDigitado = False
-        FuncoesDados.UsarCLS.RotinaErro &= "CalculaTotalDigitado"
+        FuncoesDados.UsarCLS.RotinaErro = "CalculaTotalDigitado"
         Try
             ' The running total is kept as text and parsed again at each step.
             Dim TotalDigitado As String
