@@ -135,6 +135,7 @@ Partial Public Class FRM_Divide_Assinada
         Catch Ex As Exception
             ' Any exception ends with Retorno still False, so the caller sees the same result as a
             ' failed slot.
+            UsarCLS.RotinaErro = "ArmazenaValoresParcela"
             UsarCLS.MontaMsgErro(Ex.Message, True)
             UsarCLS.MontaInsertErro(Ex.Message)
         End Try
