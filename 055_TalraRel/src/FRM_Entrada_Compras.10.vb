@@ -336,6 +336,7 @@ ProcessaItem:
                 vICMSST = FormataCampo(UsarCLS.ArqXmlLeNode(0, ListaItensNFe.Item(ii).Text, 0, "det", "ICMS", "vICMSST", arqXML), 6)
                 vDesc = FormataCampo(UsarCLS.ArqXmlLeNode(0, ListaItensNFe.Item(ii).Text, 0, "det", "prod", "vDesc", arqXML), 6)
                 vFrete = FormataCampo(UsarCLS.ArqXmlLeNode(0, ListaItensNFe.Item(ii).Text, 0, "det", "prod", "vFrete", arqXML), 6)
+                ST = Nothing
                 If VltICMS > 0 Then
                     ST = "T"
                 End If
