@@ -162,7 +162,7 @@ Partial Public Class FRM_Entrada_Compras
             If dsMultiploPgto.Tables(0).Rows.Count = 0 Then
                 Return False
             End If
-            If arzExibe = -1 Then
+            If arzExibe > 1 Then
                 DtVencimentoVarios.Properties.DataSource = dsMultiploPgto.Tables(0)
             End If
             rs = True
