@@ -266,8 +266,8 @@ Partial Public Class FRM_Entrada_Compras
                 ComandoSQL = ComandoSQL & "	CAST('0' as [money]) as [Valor ICMS], " & vbNewLine
                 ComandoSQL = ComandoSQL & "	CAST('0' as [money]) as [Valor ICMS ST], " & vbNewLine
                 ComandoSQL = ComandoSQL & "    E.[Dividido por], " & vbNewLine
-                ComandoSQL = ComandoSQL & "	CAST('0' as [nvarchar]) as [Valor Acrescimo],  " & vbNewLine
-                ComandoSQL = ComandoSQL & "	CAST('0' as [nvarchar]) as [Valor Desconto]  " & vbNewLine
+                ComandoSQL = ComandoSQL & "	CAST('0' as [money]) as [Valor Acrescimo],  " & vbNewLine
+                ComandoSQL = ComandoSQL & "	CAST('0' as [money]) as [Valor Desconto]  " & vbNewLine
                 ComandoSQL = ComandoSQL & "FROM " & vbNewLine
                 ComandoSQL = ComandoSQL & "    [Pedidos Compras] P " & vbNewLine
                 ComandoSQL = ComandoSQL & "INNER JOIN " & vbNewLine
