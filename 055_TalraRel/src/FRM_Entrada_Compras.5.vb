@@ -141,7 +141,7 @@ Partial Public Class FRM_Entrada_Compras
         Try
             If e.KeyCode = 13 Then
                 CalculaLinha(GridView2.FocusedRowHandle)
-                If GridView2.FocusedColumn.FieldName = "ColIPI" Then
+                If GridView2.FocusedColumn.FieldName = "Alíquota IPI" Then
                     If MsgBox("Deseja incluir mais produtos ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, UsarCLS.paf_nome) = MsgBoxResult.Yes Then
                         e.Handled = False
                         CarregaCardapio()
@@ -487,6 +487,7 @@ Partial Public Class FRM_Entrada_Compras
             PagamentoVarios.ArmazenaValor = txtTotalNota.Text
             ' Modal, so dsMultiploPgto is read only after the payment dialog closes.
             PagamentoVarios.ShowDialog()
+            PagamentoVarios.Dispose()
 
             ' If no payments were entered, the form returns to the single due-date field and
             ' focuses it.
