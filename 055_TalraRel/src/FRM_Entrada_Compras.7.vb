@@ -284,7 +284,7 @@ Partial Public Class FRM_Entrada_Compras
             If ReadConfig("Sintegra", "FornecedorInscricao", "0", UsarCLS.arqConfig) = "1" Then
                 If Trim(txtInscricaoFornecedor.Text) = "" Then
                     MsgBox("Inscrição estadual do fornecedor em branco !", 48 + 0, UsarCLS.paf_nome)
-                    LimpaeFoco(txtCNPJFornecedor)
+                    LimpaeFoco(txtInscricaoFornecedor)
                     Exit Function
                 End If
             End If
