@@ -356,6 +356,7 @@ Partial Public Class FRM_Entrada_Compras
             End If
 
             TelaCard.ShowDialog()
+            TelaCard.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message)
