@@ -333,7 +333,7 @@ Public Class FRM_Entrega_Mapa_Espera
             ' CloseFRM sets it to an empty string, so empty means nothing was chosen.
             RetornoMesaMapa = GridView2.GetRowCellDisplayText(GridView2.FocusedRowHandle, "Telefone")
             Me.Close()
-            EscolhePedidoDelivery = False
+            EscolhePedidoDelivery = True
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
