@@ -110,9 +110,9 @@ Public Class FRM_Escolhe_Funcao
                     ListView2.Items.Add(LinhaEscolhe)
                 End If
 
-                ' As grouped, a True Config_Cartao_Cadastro_Portaria hides Fidelidade in every
-                ' mode, not only in Cartão. Entrega and Crédito never show it.
-                If UsarCLS.Config_Controle_Fidelidade = True AndAlso (UsarCLS.FrmVenda <> "Entrega" And UsarCLS.FrmVenda <> "Crédito" And (UsarCLS.FrmVenda <> "Cartão" And UsarCLS.Config_Cartao_Cadastro_Portaria = False)) Then
+                ' A True Config_Cartao_Cadastro_Portaria hides Fidelidade only in Cartão.
+                ' Entrega and Crédito never show it.
+                If UsarCLS.Config_Controle_Fidelidade = True AndAlso (UsarCLS.FrmVenda <> "Entrega" And UsarCLS.FrmVenda <> "Crédito" And (UsarCLS.FrmVenda <> "Cartão" Or UsarCLS.Config_Cartao_Cadastro_Portaria = False)) Then
                     LinhaEscolhe = New ListViewItem("005 - Fidelidade")
                     ListView2.Items.Add(LinhaEscolhe)
                 End If
