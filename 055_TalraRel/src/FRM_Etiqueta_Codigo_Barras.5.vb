@@ -63,7 +63,7 @@ Partial Public Class FRM_Etiqueta_Codigo_Barras
                 Exit Function
             End If
 
-            If CDblMister(txtQtdeLinhasIntervalo.Text) = 0 Then
+            If CDblMister(txtQtdeLinhasIntervalo.Text) < 0 Then
                 MontaMsgBox("Quantidade de etiquetas inválida!", vbAbortRetryIgnore, UsarCLS.paf_nome)
                 LimpaeFoco(txtQtdeLinhasIntervalo, True)
                 Exit Function
