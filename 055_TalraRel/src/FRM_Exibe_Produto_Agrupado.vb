@@ -10,14 +10,14 @@ Public Class FRM_Exibe_Produto_Agrupado
 
     ''' <summary>
     ''' Closing cancels every close while this is False, and only CloseFrm sets it, so the end
-    ''' button and Escape are the only ways out.
+    ''' button, Escape and a failed load are the only ways out.
     ''' </summary>
     Private CloseAllow As Boolean
 
     Private Sub FRM_Agrupamento_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             If LoadFrm() = False Then
-                Me.Close()
+                CloseFrm()
                 Exit Sub
             End If
         Catch ex As Exception
