@@ -170,7 +170,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
         '
         Me.PbMenuFechaConfirmandoSemVisualizar.Index = 2
         Me.PbMenuFechaConfirmandoSemVisualizar.Shortcut = System.Windows.Forms.Shortcut.F7
-        Me.PbMenuFechaConfirmandoSemVisualizar.Text = "Fechar Confirmando Valores"
+        Me.PbMenuFechaConfirmandoSemVisualizar.Text = "Fechar Confirmando Valores Sem Visualizar"
         '
         'PbMenuBaixarEstoque
         '
