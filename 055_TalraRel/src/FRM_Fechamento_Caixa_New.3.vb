@@ -94,7 +94,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
             dpgto.Item("Cartão") = CBool2(cartao)
             dpgto.Item("Ticket") = CBool2(ticket)
             dpgto.Item("Retirada") = CBool2(retirada)
-            dpgto.Item("Valor Retirada") = CBool2(ValorRetirada)
+            dpgto.Item("Valor Retirada") = FormataPreco(c_double(ValorRetirada))
             dsPgto.Tables(0).Rows.Add(dpgto)
             linhaAdiciona = True
         Catch ex As Exception
