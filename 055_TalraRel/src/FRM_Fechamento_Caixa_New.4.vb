@@ -29,6 +29,8 @@ Partial Public Class FRM_Fechamento_Caixa_New
     ''' </summary>
     Private Function finaliza(ByVal ComVZL As Boolean) As Boolean
 
+        Dim marcouProcesso As Boolean = False
+
         Try
             Dim indice As Integer
 
@@ -37,11 +39,12 @@ Partial Public Class FRM_Fechamento_Caixa_New
                 Return False
             End If
 
-            ' Marks this register as in process. The Finally block clears the mark on every exit,
-            ' including the early returns above and below.
+            ' Marks this register as in process. Once the mark is set here, the Finally block
+            ' clears it on every exit, including the early returns below.
             If UsarCLS.ProcessoCaixasEmUso(UsarCLS.ConexaoDados, UsarCLS.CaixaNumero, True, False) = False Then
                 Return False
             End If
+            marcouProcesso = True
 
             ' Paired with mudaRede(True) further down and in the Finally block, so an abort never
             ' leaves it switched off.
@@ -478,10 +481,12 @@ Problema2:
         Finally
 
 
-            ' Runs on every path, including returns made before mudaRede(False) or before the
-            ' in-process mark was set.
+            ' Runs on every path, including returns made before mudaRede(False). The in-process
+            ' mark is cleared only when this call set it.
             Call mudaRede(True)
-            UsarCLS.ProcessoCaixasEmUso(UsarCLS.ConexaoDados, UsarCLS.CaixaNumero, False, False)
+            If marcouProcesso = True Then
+                UsarCLS.ProcessoCaixasEmUso(UsarCLS.ConexaoDados, UsarCLS.CaixaNumero, False, False)
+            End If
 
             PwRespostaTEF.Visible = False
             pbar.Visible = False
