@@ -394,6 +394,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
         Dim i As Int32
         Dim valorInformado As String
         Dim valorDinheiro As String
+        Dim temDinheiro As Boolean
         Dim DataVencimento As String
         recebimento = False
         Try
@@ -411,12 +412,16 @@ Partial Public Class FRM_Fechamento_Caixa_New
                 If GridView2.GetRowCellDisplayText(i, "Tipo Pagamento") = "SANGRIA DINHEIRO" Then
                     valorDinheiro = c_double(GridView2.GetRowCellDisplayText(i, "Valor Apurado"))
                 End If
+                If GridView2.GetRowCellDisplayText(i, "Tipo Pagamento") = "DINHEIRO" Then
+                    temDinheiro = True
+                End If
             Next
 
             For i = 0 To GridView2.RowCount - 1
 
-                ' Same Retirada rule as in concilia: flagged rows get no receivable.
-                If GridView2.GetRowCellValue(i, "Retirada") = False Then
+                ' Same Retirada rule as in concilia: flagged rows get no receivable. The sangria
+                ' row gets none of its own when a cash row carries its amount.
+                If GridView2.GetRowCellValue(i, "Retirada") = False AndAlso Not (temDinheiro AndAlso GridView2.GetRowCellDisplayText(i, "Tipo Pagamento") = "SANGRIA DINHEIRO") Then
 
                     If GridView2.GetRowCellValue(i, "Tipo Pagamento") <> "DINHEIRO" Then
                         valorInformado = FormataPreco(c_double(GridView2.GetRowCellDisplayText(i, "Valor Apurado")) + c_double(GridView2.GetRowCellDisplayText(i, "Valor Retirada")))
