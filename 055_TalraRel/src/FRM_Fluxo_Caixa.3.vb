@@ -213,6 +213,8 @@ Partial Public Class FRM_Fluxo_Caixa
             Filtrar = True
 
         Catch Excpt As Exception
+            PbAguarde.Visible = False
+            Me.Cursor = Cursors.Default
             UsarCLS.MontaMsgErro(Excpt.Message, True)
             UsarCLS.MontaInsertErro(Excpt.Message)
         End Try
@@ -315,6 +317,8 @@ Partial Public Class FRM_Fluxo_Caixa
             ImprimeFluxo(False, "Fluxo de Caixa")
 
         Catch Excpt As Exception
+            UsarCLS.MontaMsgErro(Excpt.Message, True)
+            UsarCLS.MontaInsertErro(Excpt.Message)
         End Try
 
     End Sub
