@@ -212,8 +212,9 @@ Public Class FRM_Gerar_Cartoes
         Dim CartaoJaCadastrado As String
         VerificaCartaoJaCadastrado = False
         UsarCLS.RotinaErro = "VerificaCartaoJaCadastrado"
+        Dim ConexaoFuncoesDados2 As SqlClient.SqlConnection = Nothing
         Try
-            Dim ConexaoFuncoesDados2 As New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
+            ConexaoFuncoesDados2 = New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
             ConexaoFuncoesDados2.Open()
             For count As Long = txtCartaoInicial.Text To txtCartaoFinal.Text
                 Dim comandoFuncoesDados2 As New SqlClient.SqlCommand("Execute Gera_Cartoes_Verifica_Cadastrado " & Formata_Numerico_Dados(count), ConexaoFuncoesDados2)
@@ -246,15 +247,18 @@ Public Class FRM_Gerar_Cartoes
         Catch exc As Exception
             Call UsarCLS.MontaMsgErro(exc.Message, True)
             Call UsarCLS.MontaInsertErro(exc.Message)
+        Finally
+            If ConexaoFuncoesDados2 IsNot Nothing Then ConexaoFuncoesDados2.Close()
         End Try
     End Function 'Ele verifica se os cartões já foram cadastrados.
     Private Function VerificaCartaoBloqueado() As Boolean
         VerificaCartaoBloqueado = False
         UsarCLS.RotinaErro = "VerificaCartaoBloqueado"
+        Dim ConexaoFuncoesDados2 As SqlClient.SqlConnection = Nothing
         Try
             ArmazenaTextoBloqueio = Nothing
             lstBloqueado.Items.Clear()
-            Dim ConexaoFuncoesDados2 As New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
+            ConexaoFuncoesDados2 = New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
             ConexaoFuncoesDados2.Open()
 
             Dim comandoFuncoesDados2 As New SqlClient.SqlCommand("Execute Gera_Cartoes_Verifica_Bloqueados " & Formata_Numerico_Dados(txtCartaoInicial.Text) & "," & Formata_Numerico_Dados(txtCartaoFinal.Text), ConexaoFuncoesDados2)
@@ -270,14 +274,17 @@ Public Class FRM_Gerar_Cartoes
         Catch exc As Exception
             Call UsarCLS.MontaMsgErro(exc.Message, True)
             Call UsarCLS.MontaInsertErro(exc.Message)
+        Finally
+            If ConexaoFuncoesDados2 IsNot Nothing Then ConexaoFuncoesDados2.Close()
         End Try
     End Function
 
     Private Function GeraLocalFRM() As Boolean
         GeraLocalFRM = False
         UsarCLS.RotinaErro = "GeraLocalFRM1"
+        Dim ConexaoFuncoesDados As SqlClient.SqlConnection = Nothing
         Try
-            Dim ConexaoFuncoesDados As New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
+            ConexaoFuncoesDados = New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
             ConexaoFuncoesDados.Open()
             For count As Long = txtCartaoInicial.Text To txtCartaoFinal.Text
                 If ProcuraListaBloqueado(count) = False Then
@@ -329,6 +336,8 @@ Public Class FRM_Gerar_Cartoes
         Catch exc As Exception
             Call UsarCLS.MontaMsgErro(exc.Message, True)
             Call UsarCLS.MontaInsertErro(exc.Message)
+        Finally
+            If ConexaoFuncoesDados IsNot Nothing Then ConexaoFuncoesDados.Close()
         End Try
     End Function
     Private Function ProcuraListaBloqueado(ByVal Cartao As String) As Boolean
@@ -572,7 +581,7 @@ Public Class FRM_Gerar_Cartoes
             ''aqui eu coloquei o preco de venda
             Try
                 UsarCLS.ProcuraCampos("Nome Produto", "Pesável", "Quantidade Venda", "Créditos", "Preço Venda", "Permitir Venda Fracionada", "", "", "", "", ConexaoFuncoesDados, "Execute Produto_Seleciona_Dados_Venda " & Formata_Texto_Dados(txtCodigoIngresso.Text) & "," & Formata_Numerico_Dados(UsarCLS.ConfigLoja), False)
-            Catch ex As Exception : Exit Function : End Try
+            Catch ex As Exception : Call UsarCLS.MontaMsgErro(ex.Message, True) : Call UsarCLS.MontaInsertErro(ex.Message) : Exit Function : End Try
             If UsarCLS.Retorno1 = "" Then
                 MontaMsgBox("Produto não encontrado!", 2, UsarCLS.paf_nome)
                 Exit Function
