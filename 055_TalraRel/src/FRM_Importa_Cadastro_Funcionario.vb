@@ -302,6 +302,8 @@ Public Class FRM_Importa_Cadastro_Funcionario
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
 
+        Finally
+            If objConn IsNot Nothing Then objConn.Close()
         End Try
 
     End Function
@@ -384,6 +386,8 @@ Public Class FRM_Importa_Cadastro_Funcionario
 			UsarCLS.MontaMsgErro(ex.Message, True)
 			UsarCLS.MontaInsertErro(ex.Message)
 
+		Finally
+			If objConn IsNot Nothing Then objConn.Close()
 		End Try
 
 	End Function
