@@ -308,7 +308,7 @@ Public Class FRM_Importacao_Caixas
         Try
             Timer1.Enabled = False
             If Not PageLoad() Then
-                Me.Close()
+                CloseFRM()
             End If
         Catch ex As Exception
 
