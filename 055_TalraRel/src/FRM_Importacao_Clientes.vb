@@ -210,12 +210,12 @@ Public Class FRM_Importacao_Clientes
         ' log shows the whole call path.
         UsarCLS.RotinaErro &= "CopiaClienteSQL"
         CopiaClienteSQL = False
+        Dim conn As System.Data.SqlClient.SqlConnection = Nothing
         Try
             Dim qtregistros As Long
 
 
             Dim insert, selecao As String
-            Dim conn As System.Data.SqlClient.SqlConnection
 
             Dim X, Y, Z As System.Data.SqlClient.SqlCommand
 
@@ -404,7 +404,9 @@ Public Class FRM_Importacao_Clientes
             UsarCLS.MontaInsertErro(ex.Message)
 
         Finally
-
+            If conn IsNot Nothing Then
+                conn.Dispose()
+            End If
         End Try
     End Function
 
