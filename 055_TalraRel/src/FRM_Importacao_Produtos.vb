@@ -359,7 +359,7 @@ Partial Public Class FRM_Importacao_Produtos
             T_Tabela = UsarCLS.PreparaCamposInsert(UsarCLS.ConexaoDados, "Estoque")
 
             Dim server_connectionString As String = UsarCLS.ConexaoMDB
-            Dim server_connection As New SqlClient.SqlConnection(server_connectionString)
+            Using server_connection As New SqlClient.SqlConnection(server_connectionString)
             server_connection.Open()
 
             For Contador1 = 0 To ds.Tables(0).Rows.Count - 1 Step 1
@@ -375,7 +375,7 @@ Partial Public Class FRM_Importacao_Produtos
                     If UsarCLS.Config_MultiLojas_Nao_Importar_Ordenacao_touch = True Then
                         If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "UPDATE [Estoque] SET [Ordem Touch] = " & UsarCLS.C_numCampo(UsarCLS.MaximaOrdemTouch(UsarCLS.ConexaoDados, ds.Tables(0).Rows(Contador1).Item("Loja"), False, ds.Tables(0).Rows(Contador1).Item("Subgrupo"), CBool2(ds.Tables(0).Rows(Contador1).Item("Não Exibir no Cardápio"))), False) & " WHERE [Código Produto] = " & UsarCLS.C_numCampo(ds.Tables(0).Rows(Contador1).Item("Código Produto"), False) & " AND [Loja] = " & UsarCLS.C_numCampo(ds.Tables(0).Rows(Contador1).Item("Loja"), False), False) = False Then
                             CopyProduto = False
-                            Exit For
+                            Exit Function
                         End If
                     End If
 
@@ -519,6 +519,7 @@ Proximo:
             ds.Dispose()
 
             server_connection.Close()
+            End Using
 
             CopyProduto = True
 
@@ -562,7 +563,7 @@ Proximo:
             T_Tabela = UsarCLS.PreparaCamposInsert(UsarCLS.ConexaoDados, "Composições")
 
             Dim server_connectionString As String = UsarCLS.ConexaoMDB
-            Dim server_connection As New SqlClient.SqlConnection(server_connectionString)
+            Using server_connection As New SqlClient.SqlConnection(server_connectionString)
             server_connection.Open()
 
             T_Registro = ds.Tables(0).Rows.Count
@@ -598,6 +599,7 @@ Proximo:
             ds.Dispose()
 
             server_connection.Close()
+            End Using
 
             CopyComposicao = True
 
@@ -641,7 +643,7 @@ Proximo:
             T_Tabela = UsarCLS.PreparaCamposInsert(UsarCLS.ConexaoDados, "Adicionais")
 
             Dim server_connectionString As String = UsarCLS.ConexaoMDB
-            Dim server_connection As New SqlClient.SqlConnection(server_connectionString)
+            Using server_connection As New SqlClient.SqlConnection(server_connectionString)
             server_connection.Open()
 
             T_Registro = ds.Tables(0).Rows.Count
@@ -677,6 +679,7 @@ Proximo:
             ds.Dispose()
 
             server_connection.Close()
+            End Using
 
             CopyEspecial = True
 
@@ -720,7 +723,7 @@ Proximo:
             T_Tabela = UsarCLS.PreparaCamposInsert(UsarCLS.ConexaoDados, "Grupo Subgrupo")
 
             Dim server_connectionString As String = UsarCLS.ConexaoMDB
-            Dim server_connection As New SqlClient.SqlConnection(server_connectionString)
+            Using server_connection As New SqlClient.SqlConnection(server_connectionString)
             server_connection.Open()
 
             T_Registro = ds.Tables(0).Rows.Count
@@ -759,6 +762,7 @@ Proximo:
             ds.Dispose()
 
             server_connection.Close()
+            End Using
 
             CopySubgrupo = True
 
@@ -803,7 +807,7 @@ Proximo:
             T_Tabela = UsarCLS.PreparaCamposInsert(UsarCLS.ConexaoDados, "Modo Preparo")
 
             Dim server_connectionString As String = UsarCLS.ConexaoMDB
-            Dim server_connection As New SqlClient.SqlConnection(server_connectionString)
+            Using server_connection As New SqlClient.SqlConnection(server_connectionString)
             server_connection.Open()
 
             T_Registro = ds.Tables(0).Rows.Count
@@ -841,6 +845,7 @@ Proximo:
             ds.Dispose()
 
             server_connection.Close()
+            End Using
 
             CopyModoPreparo = True
 
@@ -886,7 +891,7 @@ Proximo:
             T_Tabela = UsarCLS.PreparaCamposInsert(UsarCLS.ConexaoDados, "Unidades")
 
             Dim server_connectionString As String = UsarCLS.ConexaoMDB
-            Dim server_connection As New SqlClient.SqlConnection(server_connectionString)
+            Using server_connection As New SqlClient.SqlConnection(server_connectionString)
             server_connection.Open()
 
             T_Registro = ds.Tables(0).Rows.Count
@@ -924,6 +929,7 @@ Proximo:
             ds.Dispose()
 
             server_connection.Close()
+            End Using
 
             CopyUnidade = True
 
