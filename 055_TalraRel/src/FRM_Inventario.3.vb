@@ -321,7 +321,7 @@ Partial Public Class FRM_Inventario
                 dr("Nome Produto") = Produto
                 dr("Unidade 2") = VendaUND
                 dr("Unidade Venda") = VendaUND
-                dr("Quantidade Contada") = ContadaQTDE
+                dr("Quantidade Contada") = CDbl2(ContadaQTDE)
                 dr("Quantidade Atual") = CDbl2(AtualQTDE)
                 dr("Diferença") = CDbl2(ContadaQTDE) - CDbl2(AtualQTDE)
                 dr("Fornecedor") = Fornecedor
@@ -339,7 +339,7 @@ Partial Public Class FRM_Inventario
                 dr("Nome Produto") = Produto
                 dr("Unidade 2") = VendaUND
                 dr("Unidade Venda") = CompraUND
-                dr("Quantidade Contada") = ContadaQTDE
+                dr("Quantidade Contada") = CDbl2(ContadaQTDE)
                 dr("Quantidade Atual") = CDbl2(AtualQTDE)
                 dr("Diferença") = CDbl2(ContadaQTDE) - CDbl2(AtualQTDE)
                 dr("Fornecedor") = Fornecedor
@@ -430,6 +430,8 @@ Partial Public Class FRM_Inventario
             Me.GridView2.PostEditor()
             GridView2.UpdateCurrentRow()
         Catch ex As Exception
+            Call UsarCLS.MontaMsgErro(ex.Message, True)
+            Call UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
@@ -449,6 +451,8 @@ Partial Public Class FRM_Inventario
             If GridView2.DataRowCount = 0 Then Exit Sub
             Call CalculaLinha(GridView2.FocusedRowHandle)
         Catch ex As Exception
+            Call UsarCLS.MontaMsgErro(ex.Message, True)
+            Call UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
