@@ -196,7 +196,7 @@ ComecoNome:
             ' records removed first, so the inserts in Click_Update replace them instead of adding
             ' to them.
             If txtCodigoInventario.Text = "" Then
-                Call Click_Cria_Codigo()
+                If Not Click_Cria_Codigo() Then Return False
             Else
                 If Not UsarCLS.InserirAtualizaRegistro(UsarCLS.ConexaoDados, "CotacaodePrecos_Delete " & Formata_Numerico_Dados(txtCodigoInventario.Text), UsarCLS.TemWEB) Then Return False
             End If
