@@ -48,7 +48,7 @@ Public Class FRM_Inventario_Touch
             ' Remoto is set only on success. On failure this exits without a message, and Load
             ' then closes the form.
             If UsarCLS.ProcuraCampoBD1("Usar Web Service", UsarCLS.ConexaoDadosLocal, "SELECT [Usar Web Service] FROM [Configurações Rede]", False) Then
-                Me.Remoto = False
+                Me.Remoto = CBool2(UsarCLS.Retorno1)
             Else
                 PageLoadFRM = False
                 Exit Function
