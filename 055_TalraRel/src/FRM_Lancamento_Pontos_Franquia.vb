@@ -181,6 +181,7 @@ Public Class FRM_Lancamento_Pontos_Franquia
             ' In web mode the grid is emptied instead of queried again.
             If UsarCLS.TemWEB Then
                 GridControl1.DataSource = Nothing
+                FinalizaGravacao = True
             Else
                 If Not FiltraGrade(False) Then
                     FinalizaGravacao = False
@@ -615,7 +616,7 @@ Public Class FRM_Lancamento_Pontos_Franquia
             txtNomeLoja.Text = UsarCLS.Retorno2
 
             If Not FinalizaGravacao() Then
-                PesquisaLoja = True
+                PesquisaLoja = False
 
                 Exit Function
             End If
@@ -768,6 +769,8 @@ Public Class FRM_Lancamento_Pontos_Franquia
 
         UsarCLS.RotinaErro = "PrintGridControl"
 
+        Dim Lnk As DevExpress.XtraPrinting.PrintableComponentLink = Nothing
+
         Try
             If GridView2.DataRowCount = 0 Then
                 MontaMsgBox("Lista sem informações!", 2, UsarCLS.paf_nome)
@@ -777,7 +780,7 @@ Public Class FRM_Lancamento_Pontos_Franquia
 
             Cursor.Current = Cursors.WaitCursor
 
-            Dim Lnk As New DevExpress.XtraPrinting.PrintableComponentLink(New DevExpress.XtraPrinting.PrintingSystem())
+            Lnk = New DevExpress.XtraPrinting.PrintableComponentLink(New DevExpress.XtraPrinting.PrintingSystem())
 
             GridControl1.DataSource = GridControl1.DataSource
             Lnk.Component = GridControl1
@@ -832,6 +835,12 @@ Public Class FRM_Lancamento_Pontos_Franquia
         Finally
             ' The cursor is restored on every exit, including errors.
             Cursor.Current = Cursors.Default
+            If Lnk IsNot Nothing Then
+                If Lnk.PrintingSystem IsNot Nothing Then
+                    Lnk.PrintingSystem.Dispose()
+                End If
+                Lnk.Dispose()
+            End If
         End Try
     End Function
 
