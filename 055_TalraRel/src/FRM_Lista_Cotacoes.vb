@@ -30,9 +30,10 @@ Partial Public Class FRM_Lista_Cotacoes
 
             LimpaCampos()
 
-            ' Setting the index in code does not call TrocaBusca. The search box keeps its
-            ' designer format and length of 50 until the user changes the search type.
+            ' Setting the index in code does not call TrocaBusca, so it is called here to give
+            ' the search box the format and length of the preselected search type.
             cbTipoBusca.SelectedIndex = 1
+            TrocaBusca()
 
             PageLoad = True
             Exit Function
