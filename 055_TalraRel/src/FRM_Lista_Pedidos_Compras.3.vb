@@ -161,13 +161,13 @@ Partial Public Class FRM_Lista_Pedidos_Compras
     End Sub
     ''' <summary>
     ''' Index 0 of cbPesquisa searches by delivery-date range and index 1 by invoice number (NF).
-    ''' The check for the chosen index runs before the mode is read, so it also gates the pending
-    ''' listing, whose query uses neither input.
+    ''' The check for the chosen index runs only in delivered mode, since the pending listing's
+    ''' query uses neither input.
     ''' </summary>
     Private Sub Filtrar(ByVal Alerta As Boolean)
         UsarCLS.RotinaErro = "Filtrar"
         Try
-            Select Case Me.cbPesquisa.SelectedIndex
+            Select Case If(RdPendentes.Checked, -1, Me.cbPesquisa.SelectedIndex)
                 Case 0
                     If UsarCLS.VerificaPeriodoValido(txtDataInicio.Text, txtDataFim.Text) = False Then
                         FuncoesDados.LimpaeFoco(txtDataInicio, False)
@@ -398,6 +398,7 @@ Partial Public Class FRM_Lista_Pedidos_Compras
                 Me.ColQuantidadeEncomenda.Visible = True
                 Me.txtDataFim.Enabled = False
                 Me.txtDataInicio.Enabled = False
+                Me.PbMenuSelecionar.Enabled = True
                 ' Switching to pending reloads at once, with no message if empty. Switching to
                 ' delivered waits for the user to filter.
                 Filtrar(False)
@@ -412,6 +413,8 @@ Partial Public Class FRM_Lista_Pedidos_Compras
                 Me.ColQuantidadeEncomenda.Visible = False
                 Me.txtDataFim.Enabled = True
                 Me.txtDataInicio.Enabled = True
+                Me.PbMenuSelecionar.Enabled = False
+                LimpaTela2()
                 ' Focus goes to the start date, where F7 and Enter on the delivered option also
                 ' lead.
                 Me.txtDataInicio.Focus()
