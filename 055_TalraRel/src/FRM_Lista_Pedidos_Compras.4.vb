@@ -137,10 +137,10 @@ Partial Public Class FRM_Lista_Pedidos_Compras
             MontaMsgBox("Pedido eliminado com sucesso !", MSGBOX_BOTOES.VBInformation_1, UsarCLS.paf_nome)
 
 
-            ' Both the pending and the delivered paths reach this prompt. Any Exit Try from here
+            ' Only the delivered path reaches this prompt. Any Exit Try from here
             ' on leaves the result False and skips the grid refresh, although the order is already
             ' deleted.
-            If MontaMsgBox("Deseja emitir a nota fiscal de devolução da mercadoria ?", MSGBOX_BOTOES.VBYesNo_4, UsarCLS.paf_nome) = MSGBOX_RESULTADO.VBYes_6 Then
+            If RdPendentes.Checked = False AndAlso MontaMsgBox("Deseja emitir a nota fiscal de devolução da mercadoria ?", MSGBOX_BOTOES.VBYesNo_4, UsarCLS.paf_nome) = MSGBOX_RESULTADO.VBYes_6 Then
                 Cursor = Cursors.WaitCursor
                 Application.DoEvents()
                 Dim codigo_fornecedor As String
