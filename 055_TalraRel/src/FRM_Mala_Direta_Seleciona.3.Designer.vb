@@ -1931,7 +1931,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
         'PbMenuCadastroClientes
         '
         Me.PbMenuCadastroClientes.Index = 0
-        Me.PbMenuCadastroClientes.Shortcut = System.Windows.Forms.Shortcut.CtrlL
+        Me.PbMenuCadastroClientes.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftL
         Me.PbMenuCadastroClientes.SidebarImage = CType(resources.GetObject("PbMenuCadastroClientes.SidebarImage"), System.Drawing.Image)
         Me.PbMenuCadastroClientes.Text = "Clientes"
         '
