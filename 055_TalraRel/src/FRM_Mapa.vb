@@ -7,6 +7,7 @@ Partial Public Class FRM_Mapa
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
+        Me.ResizeRedraw = True
 
     End Sub
 
@@ -34,7 +35,7 @@ Partial Public Class FRM_Mapa
         Try
             ' The address is read only when the form loads, so it must be set before the form is
             ' shown. A failure shows its message and returns False.
-            AxWebBrowser1.Navigate("http://maps.google.com/maps?q=" + FuncoesDados.ArmazenaEnderecoMapa)
+            AxWebBrowser1.Navigate("http://maps.google.com/maps?q=" + Uri.EscapeDataString(If(FuncoesDados.ArmazenaEnderecoMapa, "")))
             StatusTratamento = True
         Catch Excecao As Exception
             MessageBox.Show(Excecao.Message)
