@@ -147,8 +147,8 @@ Public Class FRM_Observacao_Produto
 
         AdicionaListaObservacoes = False
         Dim cmd As SqlClient.SqlCommand
-        Dim dr As SqlClient.SqlDataReader
-        Dim Connect As SqlClient.SqlConnection
+        Dim dr As SqlClient.SqlDataReader = Nothing
+        Dim Connect As SqlClient.SqlConnection = Nothing
 
         Try
 
@@ -168,6 +168,9 @@ Public Class FRM_Observacao_Produto
         Catch ex As Exception
             Call UsarCLS.MontaMsgErro(ex.Message, True)
             Call UsarCLS.MontaInsertErro(ex.Message)
+        Finally
+            If Not dr Is Nothing Then dr.Close()
+            If Not Connect Is Nothing Then Connect.Close()
         End Try
 
     End Function
