@@ -292,7 +292,7 @@ Partial Public Class FRM_Pagamento
 #Region " Rotinas Itens Detalhes "
     ''' <summary>
     ''' Clears earlier detail rows before a payment form is entered again. With Cartao or Ticket
-    ''' set, it removes every row marked "X" in column 2 or 3. Otherwise it removes the first row
+    ''' set, it removes every row marked "X" in column 2 or 3. Otherwise it removes every row
     ''' whose text equals FormaPgto. Returns False only when an exception was raised.
     ''' </summary>
     Private Function LimpaListaDetalhesTouch(ByVal FormaPgto As String, ByVal Cartao As Boolean, ByVal Ticket As Boolean) As Boolean
@@ -320,7 +320,7 @@ Partial Public Class FRM_Pagamento
                         ' given to AddListaDetalhesTouch.
                         If ListaDetalhesTouch.Items(i).Text.ToString() = FormaPgto Then
                             ListaDetalhesTouch.Items.RemoveAt(i)
-                            Exit For
+                            Continue Do
                         End If
                     End If
                 Next i
