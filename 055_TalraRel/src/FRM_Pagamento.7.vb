@@ -234,7 +234,7 @@ Partial Public Class FRM_Pagamento
                     retorno = False
                     Exit Try
                 Else
-                    For c As Integer = 0 To CType(ChequeParcelaQTDE, Integer)
+                    For c As Integer = 1 To CType(ChequeParcelaQTDE, Integer)
                         TotalChequeCodigo += C_dblCampo(ChequeArray(c).ChequeValor)
                     Next
 
