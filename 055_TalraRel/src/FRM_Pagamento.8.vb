@@ -44,7 +44,7 @@ Partial Public Class FRM_Pagamento
             If UsarCLS.FidelidadeUpdateClienteProduto(UsarCLS.ConexaoDados, arzNumero, InfosCortesia(1).CortesiaCod, InfosCortesia(1).CortesiaLjCliente) = True Then
                 EscolheuCortesia = True
             Else
-                EscolheuAssinada = True : Exit Function
+                EscolheuCortesia = True : Exit Function
             End If
             Enter_Cortesia = True
         Catch ex As Exception
