@@ -355,7 +355,7 @@ Sair:
                 End If
 
                 If Not ClienteSelectFRM(Pesquisa_01, Pesquisa_02) Then
-                    ClienteNovoInsert()
+                    If lblCliente.Text = "" Then ClienteNovoInsert()
                     Exit Function
                 End If
                 ReturnValue = True
@@ -390,6 +390,7 @@ Sair:
                 frmPE.LojaInicioArz = cbLoja.Text
                 frmPE.ShowDialog()
             End If
+            frmPE.Dispose()
 
             ' An empty ClienteNumeroCFG means the search dialog was left without a pick. This
             ' still returns True.
@@ -996,6 +997,7 @@ Sair:
                 frmPE.QtdeClientes = UsarCLS.RespostaInputBox
                 frmPE.txtValorAssinada.Text = txtValorPendura.Text
                 frmPE.ShowDialog()
+                frmPE.Dispose()
 
                 If ArrayFiado(1).Codigo <> "" Then
                     DividirContaAssinada = True
