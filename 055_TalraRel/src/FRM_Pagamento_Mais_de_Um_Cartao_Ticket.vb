@@ -48,10 +48,16 @@ Public Class FRM_Pagamento_Mais_de_Um_Cartao_Ticket
             Select Case tela
                 Case "Cartão"
                     'Parcelar
-                    montaCard()
+                    If Not montaCard() Then
+                        abertura = False
+                        Exit Function
+                    End If
 
                 Case "Ticket"
-                    montaTicket()
+                    If Not montaTicket() Then
+                        abertura = False
+                        Exit Function
+                    End If
 
             End Select
             'Parcelar
@@ -451,8 +457,8 @@ Public Class FRM_Pagamento_Mais_de_Um_Cartao_Ticket
                 soma += Util.Numero.c_double(ds_Pagamento.Tables(0).Rows(i).Item("Valor"))
             Next
 
-            'Esta faltando centavos
-            If Util.Numero.c_double(soma) < Util.Numero.c_double(valorConta) Then
+            'Esta faltando ou sobrando centavos
+            If Util.Numero.c_double(soma) <> Util.Numero.c_double(valorConta) Then
                 'e joga na 1ª linha
                 ds_Pagamento.Tables(0).Rows(0).Item("Valor") = Util.Numero.c_double(Util.Numero.moeda(ds_Pagamento.Tables(0).Rows(0).Item("Valor") + Util.Numero.c_double(Util.Numero.moeda(Util.Numero.c_double(valorConta) - Util.Numero.c_double(soma)))))
             End If
@@ -670,7 +676,7 @@ Public Class FRM_Pagamento_Mais_de_Um_Cartao_Ticket
 #Region "Gravação"
 
     Private Sub PbMenuContinua_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuContinua.Click
-        finaliza()
+        PbContinua_Click(sender, e)
     End Sub
 
     Private Function finaliza() As Boolean
