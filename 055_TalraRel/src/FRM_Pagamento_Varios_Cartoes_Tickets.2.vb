@@ -442,7 +442,7 @@ Partial Public Class FRM_Pagamento_Varios_Cartoes_Tickets
             ' NumeroLinhasVisivel must be numeric text, or CDbl throws and the form closes.
             Do
 
-                ValorParcela = ValorTotalPedido / CDbl(NumeroLinhasVisivel)
+                ValorParcela = Math.Round(ValorTotalPedido / CDbl(NumeroLinhasVisivel), 2)
 
                 If CDbl(ValorParcela) * CDbl(NumeroLinhasVisivel) = CDbl(ValorTotalPedido) Then
 
