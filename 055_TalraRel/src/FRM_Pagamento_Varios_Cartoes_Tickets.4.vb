@@ -10,8 +10,8 @@ Partial Public Class FRM_Pagamento_Varios_Cartoes_Tickets
     Private Sub txtValor12_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtValor12.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
-                ' Enter finishes the split only while combo 12 is hidden.
-                If Not cbCartaoTicket12.Visible Then
+                ' Row 12 is the last row, so Enter finishes the split whenever it is shown.
+                If cbCartaoTicket12.Visible Then
                     Call FinalizaParcelamento()
                     e.Handled = False
                 End If
@@ -42,7 +42,7 @@ Partial Public Class FRM_Pagamento_Varios_Cartoes_Tickets
 
     Private Function Calcula_Soma_Total() As Boolean
         Calcula_Soma_Total = False
-        UsarCLS.RotinaErro = UsarCLS.RotinaErro & "Calcula_Soma_Total"
+        UsarCLS.RotinaErro = "Calcula_Soma_Total"
 
         Try
 
