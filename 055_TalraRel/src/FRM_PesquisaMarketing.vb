@@ -73,7 +73,7 @@ Public Class FRM_PesquisaMarketing
             txtNota.Focus()
             Exit Function
         End If
-        If UsarCLS.CDblMister(txtNota.Text) > 10 Then
+        If UsarCLS.CDblMister(txtNota.Text) > 10 OrElse UsarCLS.CDblMister(txtNota.Text) < 0 Then
             MsgBox("Notas até 10 !", MsgBoxStyle.Information, UsarCLS.paf_nome)
             txtNota.Focus()
             Exit Function
