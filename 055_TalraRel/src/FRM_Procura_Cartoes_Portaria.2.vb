@@ -445,12 +445,12 @@ Partial Public Class FRM_Procura_Cartoes_Portaria
                 ' A card is reprinted only after a sex or spend change, and only when the INI key
                 ' Imprime under Cadastro Portaria is "1". The default is "0".
                 If UsarCLS.CampoRetornoINI("Cadastro Portaria", "Imprime", "0", UsarCLS.arqConfig) = "1" Then
-                    ' The condition on M.[Preço] sits in WHERE, so only cards with at least one
-                    ' movement of non-zero price give a row. ProcuraCampoBD5 fills Retorno1 to
+                    ' The condition on M.[Preço] sits in the join, so a card with no movement of
+                    ' non-zero price still gives a row. ProcuraCampoBD5 fills Retorno1 to
                     ' Retorno3 with name, spend and price, and ZebraImprimeCartao reads them right
                     ' away. Any call placed between the two can overwrite them.
                     If UsarCLS.ProcuraCampoBD5("Nome Cliente", "Valor Consumação", "Preço", "", "", _
-                                               UsarCLS.ConexaoDados, "SELECT G.[Nome Cliente], G.[Valor Consumação], M.[Preço] FROM [Cartoes Gerados] G LEFT OUTER JOIN [Movimentação] M ON G.[Cartão] = M.[Mesa] WHERE G.[Cartão] = " & crtNumero(arzCartao) & " AND M.[Preço] <> 0 ORDER BY M.[Data/Hora]", False) = False Then
+                                               UsarCLS.ConexaoDados, "SELECT G.[Nome Cliente], G.[Valor Consumação], M.[Preço] FROM [Cartoes Gerados] G LEFT OUTER JOIN [Movimentação] M ON G.[Cartão] = M.[Mesa] AND M.[Preço] <> 0 WHERE G.[Cartão] = " & crtNumero(arzCartao) & " ORDER BY M.[Data/Hora]", False) = False Then
                         Rst = False
                         Exit Function
                     End If
@@ -468,9 +468,11 @@ Partial Public Class FRM_Procura_Cartoes_Portaria
                 bAfterRefresh = False
             Else
                 ' Setting SelectedIndex in code does not raise SelectionChangeCommitted, so the
-                ' box's format and MaxLength stay as they were. The edited card is then reloaded
+                ' box's format and MaxLength are set here as well. The edited card is then reloaded
                 ' by its number.
                 cbCriterioBusca.SelectedIndex = 0
+                txtDigiteAqui.Formatacao = Controles.TextoNumerico.TipoFormatacao.Numero
+                txtDigiteAqui.MaxLength = 8
                 txtDigiteAqui.Text = arzCartao
             End If
 
