@@ -419,19 +419,19 @@ Partial Public Class FRM_RelatorioBalancete
             ' query returns a row only when the year has a live entry in a selected store.
             If chkCalculaAssinadas.Checked = True Then
                 Comando = "Select R.[Loja]," & vbCrLf
-                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=1 AND " & SelecaoLojas & ") 'Jan', " & vbCrLf
-                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=2 AND " & SelecaoLojas & ") 'Fev', " & vbCrLf
-                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=3 AND " & SelecaoLojas & ") 'Mar', " & vbCrLf
-                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=4 AND " & SelecaoLojas & ") 'Abr', " & vbCrLf
-                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=5 AND " & SelecaoLojas & ") 'Mai', " & vbCrLf
-                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=6 AND " & SelecaoLojas & ") 'Jun', " & vbCrLf
-                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=7 AND " & SelecaoLojas & ") 'Jul', " & vbCrLf
-                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=8 AND " & SelecaoLojas & ") 'Ago', " & vbCrLf
-                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=9 AND " & SelecaoLojas & ") 'Set', " & vbCrLf
-                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=10 AND " & SelecaoLojas & ") 'Out', " & vbCrLf
-                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=11 AND " & SelecaoLojas & ") 'Nov', " & vbCrLf
-                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=12 AND " & SelecaoLojas & ") 'Dez', " & vbCrLf
-                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND " & SelecaoLojas & ") 'Total' " & vbCrLf
+                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=1 AND [Loja]=R.[Loja] AND " & SelecaoLojas & ") 'Jan', " & vbCrLf
+                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=2 AND [Loja]=R.[Loja] AND " & SelecaoLojas & ") 'Fev', " & vbCrLf
+                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=3 AND [Loja]=R.[Loja] AND " & SelecaoLojas & ") 'Mar', " & vbCrLf
+                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=4 AND [Loja]=R.[Loja] AND " & SelecaoLojas & ") 'Abr', " & vbCrLf
+                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=5 AND [Loja]=R.[Loja] AND " & SelecaoLojas & ") 'Mai', " & vbCrLf
+                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=6 AND [Loja]=R.[Loja] AND " & SelecaoLojas & ") 'Jun', " & vbCrLf
+                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=7 AND [Loja]=R.[Loja] AND " & SelecaoLojas & ") 'Jul', " & vbCrLf
+                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=8 AND [Loja]=R.[Loja] AND " & SelecaoLojas & ") 'Ago', " & vbCrLf
+                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=9 AND [Loja]=R.[Loja] AND " & SelecaoLojas & ") 'Set', " & vbCrLf
+                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=10 AND [Loja]=R.[Loja] AND " & SelecaoLojas & ") 'Out', " & vbCrLf
+                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=11 AND [Loja]=R.[Loja] AND " & SelecaoLojas & ") 'Nov', " & vbCrLf
+                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND Month([Data Caixa])=12 AND [Loja]=R.[Loja] AND " & SelecaoLojas & ") 'Dez', " & vbCrLf
+                Comando += "(Select COALESCE(SUM([Entrada]),0) FROM [Conta Corrente Assinada] Where [Deletado] = 0 AND Year([Data Caixa])=" & Ano & " AND [Loja]=R.[Loja] AND " & SelecaoLojas & ") 'Total' " & vbCrLf
                 Comando += "FROM [Conta Corrente Assinada] R Where [Deletado] = 0 AND Year(R.[Data Caixa])=" & Ano & " AND " & SelecaoLojasC & " " & vbCrLf
                 Comando += "GROUP BY R.[Loja]" & vbCrLf
 
