@@ -87,6 +87,7 @@ Partial Public Class FRM_Cadastro_Funcionarios
                             ' reload, the record that moved up into that position gets selected.
                             CodigoFuncionario = GridView2.GetRowCellDisplayText(itemRow, "Código Funcionário")
                             If CodigoFuncionario <> "" Then
+                                GridView2.FocusedRowHandle = itemRow
                                 frmSeleciona(CodigoFuncionario, False)
                                 LimpaeFoco(txtBuscaRapida, False)
                                 btnDelete = True
@@ -499,6 +500,7 @@ Partial Public Class FRM_Cadastro_Funcionarios
                 Nome_Arquivo_Digitais = "c:\ms\sellerionet\funcionarios.ISDB"
                 frm_id.textUserID.Text = Me.txtCodigoFuncionario.Text
                 frm_id.ShowDialog()
+                frm_id.Dispose()
             End If
         Catch Ex As Exception
             MsgBox(Ex.Message)
