@@ -585,14 +585,14 @@ Partial Public Class FRM_Cadastro_Plano_Contas
                 ' The combo is reloaded after linking and the linked account leaves it, so the
                 ' list shrinks by one. If the last item was chosen, step back one index.
                 ' Example: 5 items with index 4 chosen leaves 4 items, so index 3 is restored.
-                If IdxCid + 1 = cbPlanos2.Items.Count And CDbl(NumeroPlano) = 1 Then
-                    IdxCid = IdxCid - 1
-                End If
                 ' Only level-1 accounts can own links. If NumeroPlano is not numeric, CDbl
                 ' throws and the Catch below shows the message.
                 If CDbl(NumeroPlano) = 1 Then
                     'IREMOS INCLUIR UM VÍNCULO PARA CONTAS MÃE
                     VinculaPlano2(cbPlanos2.Text, True)
+                    If IdxCid + 1 > cbPlanos2.Items.Count Then
+                        IdxCid = IdxCid - 1
+                    End If
                     cbPlanos2.SelectedIndex = IdxCid
                 Else
                     MsgBox("Selecione um registro de plano de contas 1 para criar vinculo !", vbExclamation + vbOKOnly, UsarCLS.paf_nome)
@@ -685,7 +685,7 @@ Partial Public Class FRM_Cadastro_Plano_Contas
 
             'EXECUTA O DELETE -> APAGA TODOS OS VÍNCULOS
             If arzCompleto Then
-                arzSql = "UPDATE [Plano de Contas] SET [Plano 1] = NULL WHERE [Plano 1] = " & crtNumero(GridView1.GetRowCellDisplayText(arzRow, "Nome Conta"))
+                arzSql = "UPDATE [Plano de Contas] SET [Plano 1] = NULL WHERE [Plano 1] = " & crtNumero(lblCodigoConta.Text)
             Else
                 ' This overwrites arzRow, which account navigation and deletion also read. In
                 ' this branch it holds the focused row of the linked-accounts grid.
