@@ -33,13 +33,15 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
             End If
 
             Dim DataProximoMes As DateTime
+            Dim DataBaseVcto As DateTime
             If Trim(txtDataVcto.Text) = "" Then
                 ' The first copy falls due one month after the current due date, or one month from
                 ' today when the due date is empty.
-                DataProximoMes = DateAdd(DateInterval.Month, 1, Now)
+                DataBaseVcto = Now
             Else
-                DataProximoMes = DateAdd(DateInterval.Month, 1, CDate(txtDataVcto.Text))
+                DataBaseVcto = CDate(txtDataVcto.Text)
             End If
+            DataProximoMes = DateAdd(DateInterval.Month, 1, DataBaseVcto)
 
             dsMultiploPgto = New DataSet
             dt = New DataTable
@@ -55,10 +57,10 @@ Partial Public Class FRM_Cadastro_Contas_Pagar
             dsMultiploPgto.Tables.Add(dt)
             For f = 1 To CInt(ComCLS.RespostaInputBox)
                 addRowList(DataProximoMes, C_moneyCampo(txtValor.Text), txtDocumento.Text, txtHistorico.Text, DataAgora)
-                ' Each instalment is one month after the previous one, and DateAdd clamps to the
-                ' month's last day. For example, 31 Jan gives 28 Feb (29 in a leap year), and the
-                ' following instalments then fall on the 28th, not the 31st.
-                DataProximoMes = DateAdd(DateInterval.Month, 1, DataProximoMes)
+                ' Each instalment is one month after the previous one, counted from the due date,
+                ' and DateAdd clamps to the month's last day. For example, 31 Jan gives 28 Feb (29
+                ' in a leap year), then 31 Mar.
+                DataProximoMes = DateAdd(DateInterval.Month, f + 1, DataBaseVcto)
             Next
 
             ' When the multiple-payment screen returns False, nothing is inserted, but the method
