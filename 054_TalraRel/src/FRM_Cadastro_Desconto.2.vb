@@ -376,8 +376,8 @@ Partial Public Class FRM_Cadastro_Desconto
     End Function
     Private Function ValidaSubgrupoALL() As Boolean
         Try
-            ' This runs after the record is saved and reloaded. FrmClear never resets
-            ' ChkTodosSubgrupos, so its state is still there when this runs, even on the web path.
+            ' This runs after the record is saved and before any FrmClear, so txtCodigo still
+            ' holds the record's code, also on the web path.
             If ChkTodosSubgrupos.Checked = True Then Call SubgrupoInsertALL(False)
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -482,9 +482,9 @@ Partial Public Class FRM_Cadastro_Desconto
                 Call ValidaSubgrupoALL()
                 Return True
             Else
+                Call ValidaSubgrupoALL()
                 Call FrmClear()
                 LimpaGridControl(GridControl2)
-                Call ValidaSubgrupoALL()
                 Return True
             End If
 
