@@ -343,9 +343,9 @@ Partial Public Class FRM_Cadastro_Desconto
                 LimpaeFoco(txtCodigoProduto, False)
                 Return True
             End If
-            ' Focus moves to the row above the removed one, e.g. removing the row at handle 3
-            ' focuses handle 2.
-            itemRow = itemRow - 1
+            ' Focus moves to the row above the removed one, or to the first row when the first was
+            ' removed, e.g. removing the row at handle 3 focuses handle 2.
+            itemRow = Math.Max(itemRow - 1, 0)
             GridView5.FocusedRowHandle = itemRow
 
             Return True
