@@ -73,6 +73,7 @@ Partial Public Class FRM_Cadastro_Funcionarios
                 ' deleted one, so the selection stays in place.
                 CodUsado = Me.GridView2.GetRowCellDisplayText(CType(Me.itemRow, Integer), "Código Funcionário")
                 If CodUsado <> "" Then
+                    Me.GridView2.FocusedRowHandle = CType(Me.itemRow, Integer)
                     frmSeleciona(CodUsado, False)
                     LimpaeFoco(txtBuscaRapida, False)
                     btnDelete = True
