@@ -63,7 +63,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
             MontaMsgBox("Operação realizada com sucesso !", 1, Config.paf_nome)
 
             If BtGravaRegistro(True) = False Then
-                CompensaRegistroMultiplo = True
+                CompensaRegistroMultiplo = False
             Else
                 CompensaRegistroMultiplo = True
             End If
