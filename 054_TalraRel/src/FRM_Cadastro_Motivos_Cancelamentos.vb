@@ -194,7 +194,7 @@ Public Class FRM_Cadastro_Motivos_Cancelamentos
             ' through a filter.
             If Config.TemWEB Then
                 GridControl2.DataSource = Nothing
-                Exit Function
+                Return True
             Else
 
                 If Not ModoCarregamentoGrade() Then
