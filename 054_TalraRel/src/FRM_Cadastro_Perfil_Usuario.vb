@@ -930,6 +930,7 @@ Public Class FRM_Cadastro_Perfil_Usuario
 
             If ClassesMisterChefNet.Configuracoes.Config.TemWEB = False Then
 
+                Row = GridView2.FocusedRowHandle
                 If ModoCarregamentoGrade() = False Then
 
                     BotaoExcluir = False
