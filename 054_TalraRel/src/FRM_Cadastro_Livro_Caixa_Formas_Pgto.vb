@@ -265,8 +265,7 @@ Public Class FRM_Cadastro_Livro_Caixa_Formas_Pgto
     End Function
 
     ''' <summary>
-    ''' txtOperador and cbContaDeposito are not reset here. They keep the previous record's values
-    ''' until SelecionaRegistro overwrites them.
+    ''' Clears the code, name, account, deposit account and operator fields.
     ''' </summary>
     Private Sub LimpaTxtTela()
 
@@ -279,6 +278,8 @@ Public Class FRM_Cadastro_Livro_Caixa_Formas_Pgto
             ' txtPlanoContas1_TextChanged.
             txtPlanoContas1.Text = ""
             txtPlanoContas2.Text = ""
+            cbContaDeposito.SelectedIndex = -1
+            txtOperador.Text = ""
 
         Catch ex As Exception
         End Try
@@ -574,8 +575,7 @@ Public Class FRM_Cadastro_Livro_Caixa_Formas_Pgto
                     Me.txtCodigo.Text = Convert.ToString(dsPagamento.Tables(0).Rows(0).Item("Código Forma Pagamento"))
                 End If
 
-                ' Null columns leave the field empty, because LimpaTxtTela ran above. The operator
-                ' and deposit account instead keep their old values.
+                ' Null columns leave the field empty, because LimpaTxtTela ran above.
                 If IsDBNull(dsPagamento.Tables(0).Rows(0).Item("Operador")) = False Then
                     Me.txtOperador.Text = Convert.ToString(dsPagamento.Tables(0).Rows(0).Item("Operador"))
                 End If
