@@ -539,9 +539,6 @@ Partial Public Class FRM_Cadastro_Plano_Contas
                 ' After a link the chosen account leaves the list, so the list shrinks by one.
                 ' When the last item was selected, the index steps back. For example, with 5 items
                 ' and index 4 selected, index 3 is reselected from the 4 that remain.
-                If indice + 1 = cbPlanos2.Items.Count And NumeroPlano = 1 Then
-                    indice -= 1
-                End If
 
 
                 ' Links can only be created from a first-level account.
@@ -549,6 +546,9 @@ Partial Public Class FRM_Cadastro_Plano_Contas
                     VinculaPlano2(cbPlanos2.Text, True)
                     ' This runs after VinculaPlano2 has reloaded cbPlanos2, so the index applies
                     ' to the refreshed list.
+                    If indice + 1 > cbPlanos2.Items.Count Then
+                        indice -= 1
+                    End If
                     cbPlanos2.SelectedIndex = indice
                     Exit Sub
                 Else
@@ -658,7 +658,7 @@ Partial Public Class FRM_Cadastro_Plano_Contas
             End If
 
             If arzCompleto = True Then
-                strQuery = "UPDATE [Plano de Contas] SET [Plano 1] = NULL WHERE [Plano 1] = " & crtNumero(GridView1.GetRowCellDisplayText(arzRow, "Nome Conta"))
+                strQuery = "UPDATE [Plano de Contas] SET [Plano 1] = NULL WHERE [Plano 1] = " & crtNumero(lblCodigoConta.Text)
 
             Else
 
