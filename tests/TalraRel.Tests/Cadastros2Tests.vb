@@ -197,6 +197,28 @@ Public Class Cadastros2Tests
         Assert.Equal("VALES", CStr(linha.Rows(0)(1)))
     End Sub
 
+    ' Livro Caixa ▸ Formas de Pagamento: a payment method without a deposit account, chosen
+    ' after one showing an account and saved, does not take that account
+    <Fact>
+    Public Sub FormaPagamentoSemContaNaoHerdaConta()
+        Ambiente.Consulta("INSERT INTO [Tickets] ([Código Ticket], [Nome Ticket], [Loja]) VALUES (99127, 'TESTE I27 VALE', 1), (99128, 'TESTE I27 CHEQUE', 1)")
+        Ambiente.Consulta("INSERT INTO [Contas Financeiras] ([Código Conta], [Nome Conta], [Loja]) VALUES (99127, 'TESTE I27 BANCO', 1)")
+        Ambiente.Consulta("INSERT INTO [Formas de Pagamento] ([Código Forma Pagamento], [Nome Forma Pagamento], [Loja], [Conta p/ Depósito]) VALUES (99127, 'TESTE I27 VALE', 1, 99127)")
+        Ambiente.Consulta("INSERT INTO [Formas de Pagamento] ([Código Forma Pagamento], [Nome Forma Pagamento], [Loja]) VALUES (99128, 'TESTE I27 CHEQUE', 1)")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Livro_Caixa_Formas_Pgto)(
+            Sub() FuncoesDados.TelaCadastroFormasPagto(False, False),
+            Sub(t)
+                Dim seleciona = t.GetType().GetMethod("SelecionaRegistro", Tela.Flags)
+                seleciona.Invoke(t, {"99127", False})
+                CType(Tela.Membro(t, "cbContaDeposito"), ComboBox).SelectedValue = 99127
+                seleciona.Invoke(t, {"99128", False})
+                Tela.Clica(t, "btnMenuGravar")
+            End Sub)
+        Assert.True(SemErro(mensagens) AndAlso mensagens.Contains("Gravar esta ficha?"), String.Join(" / ", mensagens))
+        Dim conta = Ambiente.Consulta("SELECT [Conta p/ Depósito] FROM [Formas de Pagamento] WHERE [Código Forma Pagamento] = 99128").Rows(0)(0)
+        Assert.False(Not IsDBNull(conta) AndAlso CInt(conta) = 99127)
+    End Sub
+
     ' Cadastros ▸ Tipo de Nota - Configurações: a note type gets its operation nature and
     ' taxed flag, saved in [TIPONF_CFOP]
     <Fact>
