@@ -585,6 +585,39 @@ Public Class CadastrosTests
         Assert.True(mensagens.Any(Function(m) m.StartsWith("Este documento foi pago em lote")), String.Join(" / ", mensagens))
     End Sub
 
+    ' Cadastros ▸ Contas a Pagar ▸ Cria outra igual: three copies of a bill due on the 31st fall
+    ' due a month apart from that day, each clipped to its month's end (28/02, 31/03, 30/04)
+    <Fact>
+    Public Sub ContaPagarCopiasContamDoVencimento()
+        Ambiente.Consulta("INSERT INTO [Contas a Pagar] ([Loja], [Credor], [Valor], [Data Emissão], [Data Vencimento]) VALUES (1, 'TESTE I27 FORNECEDOR', 250, '2025-01-10', '2025-01-31')")
+        Dim controle = CStr(Ambiente.Consulta("SELECT [N Controle] FROM [Contas a Pagar] WHERE [Credor] = 'TESTE I27 FORNECEDOR'").Rows(0)(0))
+        ' the number of copies (the runtime's InputBox: a text box and OK), then the copies' review
+        ' screen, confirmed as shown
+        Dim dialogos As New Timer With {.Interval = 300}
+        AddHandler dialogos.Tick, Sub()
+                                      For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
+                                          If f.GetType() Is GetType(Form) Then
+                                              f.Controls.OfType(Of TextBox)().Single().Text = "3"
+                                              f.Controls.OfType(Of Button)().Single(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
+                                          ElseIf TypeOf f Is FRM_Varios_Pagamentos Then
+                                              dialogos.Stop()
+                                              Tela.Clica(f, "btnMenuOperacoesSeleciona")
+                                          End If
+                                      Next
+                                  End Sub
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Contas_Pagar)(
+            Sub() FuncoesDados.TelaCadastroContasPagar(False, False),
+            Sub(t)
+                GetType(FRM_Cadastro_Contas_Pagar).GetMethod("SelecionaRegistro", Tela.Flags).Invoke(t, {controle, False})
+                dialogos.Start()
+                Tela.Clica(t, "btnMenuCriaOutraIgual")
+            End Sub)
+        dialogos.Dispose()
+        Assert.True(mensagens.Contains("Copias geradas com sucesso !"), String.Join(" / ", mensagens))
+        Dim vencimentos = Ambiente.Consulta("SELECT [Data Vencimento] FROM [Contas a Pagar] WHERE [Credor] = 'TESTE I27 FORNECEDOR' AND [N Controle] <> " & controle & " ORDER BY [Data Vencimento]").Rows.Cast(Of DataRow)().Select(Function(r) CDate(r(0)).Date)
+        Assert.Equal({New Date(2025, 2, 28), New Date(2025, 3, 31), New Date(2025, 4, 30)}, vencimentos)
+    End Sub
+
     ' Cadastros ▸ Contas a Pagar: a new bill with its creditor, dates, value and accounts is saved
     <Fact>
     Public Sub ContaPagarNovaGravada()
