@@ -450,7 +450,7 @@ Partial Public Class FRM_Cadastro_Portaria
                 ' From here on, the card is always a generated card and CampoTexto is True.
                 txtNome.Text = ComCLS.Retorno1
 
-                chkCobrarConsumacao.Checked = ComCLS.Retorno3
+                chkCobrarConsumacao.Checked = CBool2(ComCLS.Retorno3)
                 ' The charge flag comes from the card and is locked. FrmDisabled then sends focus
                 ' to the ticket code instead of this checkbox.
                 chkCobrarConsumacao.Enabled = False
@@ -505,6 +505,7 @@ Partial Public Class FRM_Cadastro_Portaria
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            Call LimpaeFoco(txtCartao, True)
         End Try
     End Function
     ''' <summary>
