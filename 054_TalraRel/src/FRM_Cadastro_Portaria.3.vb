@@ -195,6 +195,11 @@ Partial Public Class FRM_Cadastro_Portaria
                     If ComCLS.ClientePortariaInsert(txtNome.Text, lblBarraOperador.Text, txtDDD.Text, txtTelefone.Text, txtEmail.Text, txtRG.Text, txtNascimento.Text, True, chkHomem.Checked, ConfigLoja) Then
 
                         txtFidelidadeCopia.Text = ComCLS.Retorno1
+                        ' Kept in txtFidelidade too, so a later save of the same form updates this
+                        ' customer; its TextChanged handler would clear the customer fields.
+                        RemoveHandler txtFidelidade.TextChanged, AddressOf txtFidelidade_TextChanged
+                        txtFidelidade.Text = ComCLS.Retorno1
+                        AddHandler txtFidelidade.TextChanged, AddressOf txtFidelidade_TextChanged
 
                     Else
 
