@@ -398,7 +398,7 @@ GeraSQL:
                     Return False : Exit Function
                 End If
 
-                If ComCLS.DesbloqueiaCliente(Config.ConexaoDados, Me.txtFidelidade.Text, False, "", Config.ConfigUsuarioNomeProvisorio, ClasseFuncoesGerais.ConfigLoja) = False Then Return False : Exit Function
+                If ComCLS.DesbloqueiaCliente(Config.ConexaoDados, ArmazenaCodigo, False, "", Config.ConfigUsuarioNomeProvisorio, ClasseFuncoesGerais.ConfigLoja) = False Then Return False : Exit Function
             End If
 
             Return True
