@@ -333,6 +333,7 @@ Sair:
             If UsarCLS.ProcuraCampoBD1("Não Exibir no Cardápio", UsarCLS.ConexaoDados, "SELECT [Não Exibir no Cardápio] FROM [Estoque] WHERE [Código Produto] = " & c_double(prod) & " AND [Loja] = " & C_numCampo(Loja, False), False) = True Then
                 If CBool2(UsarCLS.Retorno1) = True Then
                     OrdemMaisVendidos = ""
+                    GoTo Sair
                 Else
                     If MV = False Then
                         OrdemMaisVendidos = ""
