@@ -97,8 +97,8 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
     ''' <summary>
     ''' Returns Nothing when the Estoque lookup finds no row or throws. Once the lookup succeeds,
-    ''' both branches give the same result: MV True returns MaximaOrdemTouch, and MV False returns
-    ''' "". The menu flag does not change the outcome.
+    ''' a product not shown on the menu returns "". Otherwise MV True returns MaximaOrdemTouch,
+    ''' and MV False returns "".
     ''' </summary>
     Private Function OrdemMaisVendidos(ByVal Loja As String, ByVal prod As String, ByVal MV As Boolean) As String
 
@@ -109,6 +109,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             If ComCLS.ProcuraCampoBD1("Não Exibir no Cardápio", Config.ConexaoDados, "SELECT [Não Exibir no Cardápio] FROM [Estoque] WHERE [Código Produto] = " & c_double(prod) & " AND [Loja] = " & C_numCampo(Loja)) Then
                 If CBool2(ComCLS.Retorno1) = True Then
                     ordem = ""
+                    Return ordem
                 Else
                     If MV = True Then
                         ordem = ComCLS.MaximaOrdemTouch(Config.ConexaoDados, Loja, MV)
