@@ -445,7 +445,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                         _nome = UsarCLS.Formata_Texto_Fixo("", 25, 1)
                         _fiscal = UsarCLS.Formata_Texto_Fixo("", 50, 1)
                         _validade1 = UsarCLS.Formata_Numero_Fixo("0", 3, 0)
-                        _preco = CDbl(0).ToString("0000.00")
+                        _preco = CDbl(0).ToString("0000.00", System.Globalization.CultureInfo.InvariantCulture)
                         If Not IsDBNull(DB_READER("Nome Produto")) Then
                             ' Mid caps the name at 25 characters before it is padded to a fixed width,
                             ' so longer names are cut.
@@ -486,11 +486,11 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                         End If
 
                         If Not IsDBNull(DB_READER("Preço Venda")) Then
-                            ' ToString uses the current culture's decimal separator, and the comma is
-                            ' stripped when the line is built. Under a comma culture 12.5 becomes
-                            ' "0012,50" and then "001250". A price of 10000 or more yields five
-                            ' integer digits and a longer line.
-                            _preco = CDbl(DB_READER("Preço Venda")).ToString("0000.00")
+                            ' ToString uses the invariant culture's decimal separator, and the dot is
+                            ' stripped when the line is built. 12.5 becomes "0012.50" and then
+                            ' "001250". A price of 10000 or more yields five integer digits and a
+                            ' longer line.
+                            _preco = CDbl(DB_READER("Preço Venda")).ToString("0000.00", System.Globalization.CultureInfo.InvariantCulture)
                         End If
                         Dim value As Long = CLng(c_double(CStr(DB_READER("Código Produto"))))
 
@@ -500,7 +500,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                             ' Each line holds "0102", the one-character unit flag, the 6-digit code,
                             ' the price digits, the 3-digit Validade1, the 25-character name, 25
                             ' spaces, the 50-character reference, 200 spaces and the line break.
-                            _comeco = _comeco & "0102" & _Balanca2 & "" & _CodigoProd & Replace(_preco, ",", "") & "" & _validade1 & "" & _nome & Space(25) & "" & _fiscal & Space(50) & "" & Space(50) & "" & Space(50) & "" & Space(50) & "" & UsarCLS.PulaLinhaImpressao
+                            _comeco = _comeco & "0102" & _Balanca2 & "" & _CodigoProd & Replace(_preco, ".", "") & "" & _validade1 & "" & _nome & Space(25) & "" & _fiscal & Space(50) & "" & Space(50) & "" & Space(50) & "" & Space(50) & "" & UsarCLS.PulaLinhaImpressao
                         End If
 
 
