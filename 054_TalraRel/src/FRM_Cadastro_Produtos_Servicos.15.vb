@@ -68,7 +68,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                         cod_referencia = Formata_Texto_Fixo("", 50, 1)
                         validade1 = Formata_Texto_Fixo("", 5, 1)
                         fator_conversao = Formata_Numero_Fixo(0, 3, 0)
-                        preco = CDbl(0).ToString("0000.00")
+                        preco = CDbl(0).ToString("0000.00", System.Globalization.CultureInfo.InvariantCulture)
                         If Not IsDBNull(reader("Nome Produto")) Then
                             ' Mid cuts the name to 25 characters before it is given its fixed width.
                             dsc_produto = Formata_Texto_Fixo(Mid(reader("Nome Produto"), 1, 25), 25, 1)
@@ -107,10 +107,10 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                         End If
 
                         If Not IsDBNull(reader("Preço Venda")) Then
-                            ' Under a comma-decimal culture, 12.5 formats as "0012,50", and the
-                            ' Replace below turns that into "001250" (six digits). Prices of 10000 or
-                            ' more produce extra digits and widen the record.
-                            preco = CDbl(reader("Preço Venda")).ToString("0000.00")
+                            ' In the invariant culture, 12.5 formats as "0012.50", and the Replace
+                            ' below turns that into "001250" (six digits). Prices of 10000 or more
+                            ' produce extra digits and widen the record.
+                            preco = CDbl(reader("Preço Venda")).ToString("0000.00", System.Globalization.CultureInfo.InvariantCulture)
                         End If
 
                         ' Codes longer than six digits do not fit the six-position code field, so
@@ -121,7 +121,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                             ' Layout: constant "0102", unit flag, 6-digit code, price, 3-digit
                             ' Validade1, 25-char name, 25 blanks, 50-char reference, then four
                             ' 50-blank fields.
-                            cabecalho = cabecalho & "0102" & dsc_unidade & cod_produto & Replace(preco, ",", "") & fator_conversao & dsc_produto & Space(25) & cod_referencia & Space(50) & Space(50) & Space(50) & Space(50) & ComCLS.PulaLinhaImpressao
+                            cabecalho = cabecalho & "0102" & dsc_unidade & cod_produto & Replace(preco, ".", "") & fator_conversao & dsc_produto & Space(25) & cod_referencia & Space(50) & Space(50) & Space(50) & Space(50) & ComCLS.PulaLinhaImpressao
 
 
                         End If
