@@ -428,6 +428,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 If Arquivo <> "" Then
                     ' The button drops the old picture before its file is deleted and overwritten.
                     ' Image.FromFile keeps the file it loads open while the image is in use.
+                    If PButtonTouch.Image IsNot Nothing Then PButtonTouch.Image.Dispose()
                     PButtonTouch.Image = Nothing
                     If File.Exists("C:\Ms\MisterChefNet\imagens\" & NomeFoto) Then
                         Try
