@@ -467,7 +467,7 @@ Partial Class FRM_Cadastro_Produtos_Servicos
         Me.ColQuantidade.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
         Me.ColQuantidade.OptionsColumn.ReadOnly = True
         Me.ColQuantidade.OptionsFilter.AllowFilter = False
-        Me.ColQuantidade.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantidade", "{0:n2}")})
+        Me.ColQuantidade.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantidade", "{0:n3}")})
         Me.ColQuantidade.Visible = True
         Me.ColQuantidade.VisibleIndex = 1
         Me.ColQuantidade.Width = 188
