@@ -645,10 +645,10 @@ Public Class FRM_Cadastro_Tickets
                     If Cod = "" Then
                         Me.Row = Me.GridView2.RowCount - 1
                         Cod = Me.GridView2.GetRowCellDisplayText(CInt(Me.Row), "Código Ticket")
-                        Me.GridView2.FocusedRowHandle = CInt(Me.Row)
                     End If
 
                     Me.SelecionaRegistro(Cod, False)
+                    Me.GridView2.FocusedRowHandle = CInt(Me.Row)
                 Else
                     Me.LimpaCampos()
                 End If
