@@ -231,6 +231,7 @@ Partial Public Class FRM_Cadastro_Ultima_Z
                 lines = GridView2.GetRowCellDisplayText(arzRow, "ID")
                 GridView2.FocusedRowHandle = arzRow
             End If
+            GridView2.FocusedRowHandle = arzRow
 
             If Not SelecionaRegistro(lines, False) Then
                 DeleteReturn = False
