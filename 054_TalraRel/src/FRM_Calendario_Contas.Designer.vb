@@ -180,7 +180,7 @@
         Me.GridView2.Appearance.FixedLine.Options.UseBackColor = True
         Me.GridView2.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
         Me.GridView2.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 8.25!)
-        Me.GridView2.Appearance.FocusedCell.ForeColor = System.Drawing.Color.White
+        Me.GridView2.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Navy
         Me.GridView2.Appearance.FocusedCell.Options.UseBackColor = True
         Me.GridView2.Appearance.FocusedCell.Options.UseFont = True
         Me.GridView2.Appearance.FocusedCell.Options.UseForeColor = True
