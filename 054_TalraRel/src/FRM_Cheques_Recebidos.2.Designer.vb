@@ -555,8 +555,8 @@ Partial Public Class FRM_Cheques_Recebidos
         Me.ColBanco.AppearanceHeader.Options.UseTextOptions = True
         Me.ColBanco.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
         Me.ColBanco.Caption = "Banco"
-        Me.ColBanco.DisplayFormat.FormatString = "{0:n2}"
-        Me.ColBanco.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColBanco.DisplayFormat.FormatString = ""
+        Me.ColBanco.DisplayFormat.FormatType = DevExpress.Utils.FormatType.None
         Me.ColBanco.FieldName = "Nº Banco"
         Me.ColBanco.Name = "ColBanco"
         Me.ColBanco.OptionsColumn.AllowEdit = False
