@@ -695,17 +695,19 @@ Public Class FRM_Cadastro_Unidade
     End Sub
 
     ''' <summary>
-    ''' Returns True, which blocks the delete, when products still use the abbreviation.
+    ''' Returns True, which blocks the delete, when products still use the abbreviation or the
+    ''' check fails.
     ''' </summary>
     Private Function usando(ByVal sigla As String) As Boolean
         Try
-            If ComCLS.CampoOptional(Config.ConexaoDados, "Execute Unidades_Usando " + Texto.banco(sigla, 0, False), Config.TemWEB, True, "QTDEREG") = False Then Exit Function
+            If ComCLS.CampoOptional(Config.ConexaoDados, "Execute Unidades_Usando " + Texto.banco(sigla, 0, False), Config.TemWEB, True, "QTDEREG") = False Then Return True
             If Numero.c_double(ComCLS.Retorno1) > 0 Then
                 MsgBox("Esta unidade não pode ser excluída porque está sendo usada no cadastro de produtos!", MsgBoxStyle.Exclamation, Config.paf_nome)
                 Return True
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            Return True
         End Try
     End Function
 
