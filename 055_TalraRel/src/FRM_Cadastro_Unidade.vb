@@ -703,6 +703,7 @@ Public Class FRM_Cadastro_Unidade
             End If
         Catch exc As Exception
             MsgBox(exc.Message)
+            Return True
         End Try
     End Function
 
