@@ -318,7 +318,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
                 If Not IsDBNull(ds.Tables(0).Rows(0)("Não aceitar Pendura")) Then chkBloqueado.Checked = Convert.ToString(ds.Tables(0).Rows(0)("Não aceitar Pendura"))
 
                 If FrmCarrega() Then Return True
-                Return True
+                Return False
             End If
 
         Catch ex As Exception
