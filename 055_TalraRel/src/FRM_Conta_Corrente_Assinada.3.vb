@@ -493,7 +493,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
 
             LimpaeFoco(GridControl1, False)
 
-            ProximaLinhaRetorna = False
+            ProximaLinhaRetorna = True
             Exit Function
         Catch ex As Exception
             MsgBox(ex.Message)
