@@ -583,6 +583,7 @@ handler:
             GridView2.FocusedRowHandle = GridView2.GetSelectedRows(0) - 1
             LimpaeFoco(GridControl1, False)
 
+            ProximaLinhaRetorna = True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
