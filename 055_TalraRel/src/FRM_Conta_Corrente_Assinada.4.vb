@@ -438,7 +438,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
                                 NoSaldo = True
                             End If
                         Else
-                            GridView2.SetRowCellValue(GridView2.FocusedRowHandle, "Marcar", True)
+                            GridView2.SetRowCellValue(GridView2.FocusedRowHandle, "Marcar", False)
                         End If
                     Else
                         If CDbl2(Marca_Cupom) > 0 Then
@@ -447,7 +447,7 @@ Partial Public Class FRM_Conta_Corrente_Assinada
                                 NoSaldo = True
                             End If
                         Else
-                            GridView2.SetRowCellValue(GridView2.FocusedRowHandle, "Marcar", True)
+                            GridView2.SetRowCellValue(GridView2.FocusedRowHandle, "Marcar", False)
                         End If
 
                     End If
