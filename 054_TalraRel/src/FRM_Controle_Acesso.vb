@@ -180,8 +180,8 @@ Public Class FRM_Controle_Acesso
             End If
             '-- Foco do GRID
             Try
-                ' After each reload, focus goes back to the same handle in the screens list.
-                Me.GridView2.FocusedRowHandle = Me.FocusLinha
+                ' After each reload, focus goes back to the same handle in the rights list.
+                Me.GridView1.FocusedRowHandle = Me.FocusLinha
             Catch es As Exception
             End Try
         Catch ex As System.Exception
