@@ -416,6 +416,7 @@ Public Class RelatoriosTests
                 Assert.Single(linhas)
                 Assert.Equal("TESTE I32 EMITENTE", CStr(vista.GetRowCellValue(linhas(0), "Nome Cheque")))
                 Assert.Equal(80D, CDec(vista.GetRowCellValue(linhas(0), "Valor Total")))
+                Assert.Equal("341", vista.GetRowCellDisplayText(linhas(0), "Nº Banco"))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
