@@ -293,10 +293,10 @@ Partial Public Class FRM_Controle_Pendura
                 Exit Function
             End If
 
-            ' Several matches open the search window, seeded with the phone box's text whichever
-            ' box was searched, and the call counts as a success.
+            ' Several matches open the search window, seeded with the searched phone (the window
+            ' searches its start value as a phone), and the call counts as a success.
             If DsData.Tables(0).Rows.Count > 1 Then
-                TelaPesquisa(txtTelefone.Text)
+                TelaPesquisa(If(PesquisarPor = "Telefone", TextoPesquisa_2, ""))
                 SelecionaRegistro = True
                 Exit Function
             End If
