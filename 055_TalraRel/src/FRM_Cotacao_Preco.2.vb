@@ -190,7 +190,7 @@ Partial Public Class FRM_Cotacao_Preco
             GroupBox3.Enabled = True
             btMarcarTodos.Enabled = True
 
-            DesbloqueiaMenu(PbMenuMarcarTodasLojas, Shortcut.F3)
+            DesbloqueiaMenu(PbMenuMarcarTodasLojas, Shortcut.None)
 
             chkEncerrada.Enabled = False
             chkEncerrada.Checked = False
