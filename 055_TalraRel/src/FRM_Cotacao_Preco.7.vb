@@ -572,8 +572,8 @@ Partial Public Class FRM_Cotacao_Preco
         Try
             GridControlLojas.Enabled = True
             btMarcarTodos.Enabled = True
-            ' F3 is bound again each time the store menu is unlocked.
-            DesbloqueiaMenu(PbMenuMarcarTodasLojas, Shortcut.F3)
+            ' No shortcut: F3 is the print's.
+            DesbloqueiaMenu(PbMenuMarcarTodasLojas, Shortcut.None)
 
         Catch
         End Try
