@@ -300,9 +300,9 @@ Partial Public Class FRM_Cotacao_Preco
 
                     'pegar o email do fornecedor
                     If ComCLS.ProcuraCampoBD("e-mail", "", Config.ConexaoDados, "SELECT [e-mail] FROM Fornecedores WHERE [Código Fornecedor] = " & Formata_Numerico_Dados(ComboFornecedor.SelectedValue), Config.TemWEB) = False Then
-                        ' A failed lookup returns False after the rows were already inserted,
-                        ' printed and exported.
-                        Return False
+                        ' A failed lookup skips the email. The rows are already inserted, printed
+                        ' and exported, so the success message is still shown.
+                        GoTo 2
                     End If
                     ' When the stored address is empty, the user is asked for one. An empty answer
                     ' jumps to label 2, which skips the email but still shows the success message.
