@@ -114,9 +114,9 @@ Partial Public Class FRM_Cotacao_Preco
 
                 If Config.Config_Compras_Enviar_Email_Fornecedor Then
 
-                    ' If the lookup fails, the function returns False after the order was already
-                    ' saved, printed and exported.
-                    If FuncoesDados.ComCLS.ProcuraCampoBD("e-mail", "", Config.ConexaoDados, "SELECT [e-mail] FROM Fornecedores WHERE [Código Fornecedor] = " & CodFornecedor, Config.TemWEB) = False Then Return False
+                    ' If the lookup fails, the e-mail is skipped. The order is already saved,
+                    ' printed and exported, so success is still shown.
+                    If FuncoesDados.ComCLS.ProcuraCampoBD("e-mail", "", Config.ConexaoDados, "SELECT [e-mail] FROM Fornecedores WHERE [Código Fornecedor] = " & CodFornecedor, Config.TemWEB) = False Then GoTo Proximo
 
                     If FuncoesDados.ComCLS.Retorno1 = "" Then
 
@@ -169,7 +169,7 @@ Proximo:
 
                 If GridView5.GetRowCellDisplayText(i, "Marcar") = "Checked" Then
                     ' A column named "Loja" plus the code of each checked store must exist in
-                    ' GridView2. Any exception in this method is caught without a message, so the
+                    ' GridView2. Any exception in this method is shown and logged, and the
                     ' remaining steps are skipped.
                     GridView2.Columns("Loja" & GridView5.GetRowCellDisplayText(i, "Código Loja")).Visible = True
                     GridView2.Columns("Loja" & GridView5.GetRowCellDisplayText(i, "Código Loja")).Caption = "Loja" & GridView5.GetRowCellDisplayText(i, "Código Loja")
@@ -198,6 +198,7 @@ Proximo:
             OrdenacaoOriginal(True)
 
         Catch ex As Exception
+            FuncoesDados.ComCLS.cErro.GravaLogErro(ex, Me, , True)
         End Try
 
     End Sub
@@ -227,6 +228,7 @@ Proximo:
             OrdenacaoOriginal(True)
 
         Catch ex As Exception
+            FuncoesDados.ComCLS.cErro.GravaLogErro(ex, Me, , True)
         End Try
 
     End Sub
