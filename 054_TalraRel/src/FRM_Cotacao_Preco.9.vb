@@ -555,7 +555,7 @@ Proximo:
 
                 If TemSemFornecedor Then
 
-                    For i = 0 To GridView2.DataRowCount - 1
+                    For i = GridView2.DataRowCount - 1 To 0 Step -1
 
                         If GridView2.GetRowCellDisplayText(i, "Fornecedor") = "" Then
                             RemoveItem(CStr(i))
