@@ -356,19 +356,19 @@ Partial Public Class FRM_Cotacao_Preco
 
     ''' <summary>
     ''' Boxes are compared by their shown text. A later box is unchecked when it repeats an earlier
-    ''' one, and box 1 is never unchecked. If boxes 1 and 3 both show the same supplier,
-    ''' chkFornecedor3 is cleared. Two empty boxes also count as equal.
+    ''' checked one, and box 1 is never unchecked. If boxes 1 and 3 are checked and show the same
+    ''' supplier, chkFornecedor3 is cleared.
     ''' </summary>
     Private Function TiraFornecedorIgual() As Boolean
         TiraFornecedorIgual = False
         Try
-            If cbFornecedor2.Text = cbFornecedor1.Text Then
+            If chkFornecedor1.Checked AndAlso cbFornecedor2.Text = cbFornecedor1.Text Then
                 chkFornecedor2.Checked = False
             End If
-            If cbFornecedor3.Text = cbFornecedor1.Text Or cbFornecedor3.Text = cbFornecedor2.Text Then
+            If (chkFornecedor1.Checked AndAlso cbFornecedor3.Text = cbFornecedor1.Text) Or (chkFornecedor2.Checked AndAlso cbFornecedor3.Text = cbFornecedor2.Text) Then
                 chkFornecedor3.Checked = False
             End If
-            If cbFornecedor4.Text = cbFornecedor1.Text Or cbFornecedor4.Text = cbFornecedor2.Text Or cbFornecedor4.Text = cbFornecedor3.Text Then
+            If (chkFornecedor1.Checked AndAlso cbFornecedor4.Text = cbFornecedor1.Text) Or (chkFornecedor2.Checked AndAlso cbFornecedor4.Text = cbFornecedor2.Text) Or (chkFornecedor3.Checked AndAlso cbFornecedor4.Text = cbFornecedor3.Text) Then
                 chkFornecedor4.Checked = False
             End If
             Return True
