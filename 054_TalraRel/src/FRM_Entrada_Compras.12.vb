@@ -375,7 +375,7 @@ ProdutosItens:
                     Dim valFreteItem As String = Me.FormataCampo(ComCLS.ArqXmlLeNode(0, Me.ListaItensNFe(intItem).Text, 0, "det", "prod", "vFrete", arqXML), 6)
 
                     Dim inativo As Boolean = False
-                    Dim origem As String
+                    Dim origem As String = Nothing
 
                     ' origem is set only when the item's ICMS rate is above zero. Otherwise it is
                     ' passed on as Nothing.
