@@ -239,7 +239,7 @@ Partial Public Class FRM_Entrada_Compras
                 Exit Function
             End If
 
-            If arzExibe = -1 Then DtVencimentoVarios.Properties.DataSource = dsMultiploPgto.Tables(0)
+            If arzExibe > 1 Then DtVencimentoVarios.Properties.DataSource = dsMultiploPgto.Tables(0)
 
             PreparaDatasetNFe = True
 
