@@ -115,10 +115,8 @@ Partial Public Class FRM_Entrada_Compras
                 Comando = Comando & "	CAST('0' as [money]) as [Valor ICMS], " & vbCrLf
                 Comando = Comando & "	CAST('0' as [money]) as [Valor ICMS ST], " & vbCrLf
                 Comando = Comando & "    E.[Dividido por], " & vbCrLf
-                ' These two columns are nvarchar in this branch but money in the other, so code
-                ' reading them sees a different type depending on txtCodigoLoja.Visible.
-                Comando = Comando & "	CAST('0' as [nvarchar]) as [Valor Acrescimo],  " & vbCrLf
-                Comando = Comando & "	CAST('0' as [nvarchar]) as [Valor Desconto],  " & vbCrLf
+                Comando = Comando & "	CAST('0' as [money]) as [Valor Acrescimo],  " & vbCrLf
+                Comando = Comando & "	CAST('0' as [money]) as [Valor Desconto],  " & vbCrLf
                 Comando = Comando & "	CSOSN_Entrada, " & vbCrLf
                 Comando = Comando & "	'' as CstPis,  " & vbCrLf
                 Comando = Comando & "	'' as TipoCalcPis,  " & vbCrLf
