@@ -653,9 +653,8 @@ Partial Public Class FRM_Entrada_Compras
 
                 CalculaLinha(GridView2.FocusedRowHandle)
 
-                ' The prompt to add products appears only when the focused column's FieldName
-                ' equals "ColIPI".
-                If GridView2.FocusedColumn.FieldName = "ColIPI" Then
+                ' The prompt to add products appears only on the IPI rate column.
+                If GridView2.FocusedColumn.FieldName = "Alíquota IPI" Then
 
                     If MsgBox("Deseja incluir mais produtos ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Config.paf_nome) = MsgBoxResult.Yes Then
 
