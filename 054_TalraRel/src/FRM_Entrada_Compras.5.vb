@@ -330,6 +330,7 @@ Partial Public Class FRM_Entrada_Compras
             End If
             frm.ArmazenaValor = txtTotalNota.Text
             frm.ShowDialog()
+            frm.Dispose()
             ' If the dialog leaves no payment rows, the screen reverts to the single date field
             ' and focuses it.
             If dsMultiploPgto.Tables(0).Rows.Count = 0 Then
