@@ -182,6 +182,7 @@ Partial Public Class FRM_Entrada_Compras
                 If C_dblCampo(txtTotalNota.Text) > 0 Then frmVariosPagamentos.ArmazenaVerifica = True
                 frmVariosPagamentos.ArmazenaValor = txtTotalNota.Text
                 frmVariosPagamentos.ShowDialog()
+                frmVariosPagamentos.Dispose()
             End If
 
             ' With arzExibe False only the empty table is built, so this check returns False. In
