@@ -104,6 +104,7 @@ Partial Public Class FRM_Entrada_Compras
                 End If
                 tela.ArmazenaValor = txtTotalNota.Text
                 tela.ShowDialog()
+                tela.Dispose()
             End If
             ' An empty table after the dialog means no schedule, and the lookup is left unbound.
             If dsMultiploPgto.Tables(0).Rows.Count = 0 Then
