@@ -86,6 +86,7 @@ Partial Public Class FRM_Entrada_Compras
       ' and the error is shown.
       frm.CodigoFornecedor = Convert.ToInt32(crtNumero(txtCodigoFornecedor.Text))
       frm.ShowDialog()
+      frm.Dispose()
     Catch ex As Exception
       MsgBox(ex.Message)
     End Try
