@@ -271,7 +271,7 @@ Public Class FRM_Entrega_Mapa_Espera
             FuncoesDados.RetornoMesaMapa = Me.GridView2.GetRowCellDisplayText(Me.GridView2.FocusedRowHandle, "Telefone")
             Me.Close()
 
-            bRetorno = False
+            bRetorno = True
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
