@@ -157,8 +157,9 @@ Partial Public Class FRM_Etiqueta_Codigo_Barras
                 End If
 
 
-                ' A label count of zero is rejected before any query or menu locking.
-                If CDblMister(txtQtdeLinhasIntervalo.Text) = 0 Then
+                ' A negative label count is rejected before any query or menu locking; zero gives one
+                ' label.
+                If CDblMister(txtQtdeLinhasIntervalo.Text) < 0 Then
                     MontaMsgBox("Quantidade de etiquetas inválida!", 2, paf_nome)
 
                     LimpaeFoco(txtQtdeLinhasIntervalo, True)
