@@ -1050,7 +1050,7 @@ Partial Class FRM_Fechamento_Caixa_New
         '
         'btnMenuFechaConfirmandoSemVisualizar
         '
-        Me.btnMenuFechaConfirmandoSemVisualizar.Caption = "Fechar Confirmando Valores"
+        Me.btnMenuFechaConfirmandoSemVisualizar.Caption = "Fechar Confirmando Valores Sem Visualizar"
         Me.btnMenuFechaConfirmandoSemVisualizar.Id = 37
         Me.btnMenuFechaConfirmandoSemVisualizar.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F7)
         Me.btnMenuFechaConfirmandoSemVisualizar.Name = "btnMenuFechaConfirmandoSemVisualizar"
