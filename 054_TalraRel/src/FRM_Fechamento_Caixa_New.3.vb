@@ -339,7 +339,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
             linha("Cartão") = FuncoesDados.CBool2(cartao)
             linha("Ticket") = FuncoesDados.CBool2(ticket)
             linha("Retirada") = FuncoesDados.CBool2(retirada)
-            linha("Valor Retirada") = FuncoesDados.CBool2(ValorRetirada)
+            linha("Valor Retirada") = FormataPreco(c_double(ValorRetirada))
             linha("CancelamentoAssinadas") = FuncoesDados.CBool2(CancelamentoAssinadas)
             'adiciona
             dsPgto.Tables(0).Rows.Add(linha)
