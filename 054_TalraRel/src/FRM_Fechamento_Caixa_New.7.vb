@@ -18,6 +18,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
         recebimento = False
         Dim conta As Integer
         Dim sangriacartao As String
+        Dim temDinheiro As Boolean
         Try
             'DELETANDO OS RECEBIMENTOS ANTERIORES
             If Not FuncoesDados.ComCLS.DeletaRegistro(Config.ConexaoDados, _
@@ -36,11 +37,15 @@ Partial Public Class FRM_Fechamento_Caixa_New
                     ' later added to the DINHEIRO receipt.
                     sangriacartao = Numero.c_double(GridView2.GetRowCellDisplayText(conta, "Valor Apurado"))
                 End If
+                If GridView2.GetRowCellDisplayText(conta, "Tipo Pagamento") = "DINHEIRO" AndAlso GridView2.GetRowCellValue(conta, "Retirada") = False AndAlso Not LinhaIndicativaCancelamento(conta) Then
+                    temDinheiro = True
+                End If
             Next
             'CADASTRANDO OS NOVOS RECEBIMENTOS
             For conta = 0 To GridView2.RowCount - 1
                 'SE RECEBIMENTO NÃO FOR RETIRADO
-                If GridView2.GetRowCellValue(conta, "Retirada") = False AndAlso Not LinhaIndicativaCancelamento(conta) Then
+                ' The sangria row gets no receipt of its own when a DINHEIRO receipt carries its amount.
+                If GridView2.GetRowCellValue(conta, "Retirada") = False AndAlso Not LinhaIndicativaCancelamento(conta) AndAlso Not (temDinheiro AndAlso GridView2.GetRowCellDisplayText(conta, "Tipo Pagamento") = "SANGRIA DINHEIRO") Then
                     'VARIÁVEIS DA TABELA
                     Dim Valor As String
                     Dim DataPagamento As String
