@@ -511,7 +511,7 @@ Partial Public Class FRM_Fluxo_Caixa
 
         ' With no account rows the total box is left as it is, not set to zero.
         If GridViewContas.DataRowCount = 0 Then Exit Sub
-        UsarCLS.RotinaErro = UsarCLS.RotinaErro & "_RecalculaLinhas"
+        UsarCLS.RotinaErro = "RecalculaLinhas"
 
         Try
             Total = 0
