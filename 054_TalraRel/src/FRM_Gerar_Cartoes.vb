@@ -231,8 +231,9 @@ Public Class FRM_Gerar_Cartoes
     Private Function VerificaCartaoJaCadastrado() As Boolean
         Dim Campos As String
         VerificaCartaoJaCadastrado = False
+        Dim Conn As SqlClient.SqlConnection = Nothing
         Try
-            Dim Conn As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
+            Conn = New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
             Dim registro As SqlClient.SqlDataReader
             Conn.Open()
             Dim ind As Long
@@ -276,10 +277,13 @@ Public Class FRM_Gerar_Cartoes
         Catch ex As Exception
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
+        Finally
+            If Conn IsNot Nothing Then Conn.Close()
         End Try
     End Function
     Private Function VerificaCartaoBloqueado() As Boolean
         VerificaCartaoBloqueado = False
+        Dim Conn As SqlConnection = Nothing
         Try
             ' Cleared on every run so blocked cards from the previous range are not reported or
             ' skipped again.
@@ -287,7 +291,7 @@ Public Class FRM_Gerar_Cartoes
             ' This hidden list acts as the set of blocked numbers that GeraLocalFRM skips; it must
             ' be filled before generation starts.
             lstBloqueado.Items.Clear()
-            Dim Conn As New SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
+            Conn = New SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
             Dim registro As SqlDataReader
             Conn.Open()
             ' Unlike the duplicate check, the whole range goes to the server in one call.
@@ -306,12 +310,15 @@ Public Class FRM_Gerar_Cartoes
         Catch ex As Exception
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
+        Finally
+            If Conn IsNot Nothing Then Conn.Close()
         End Try
     End Function
     Private Function GeraLocalFRM() As Boolean
         GeraLocalFRM = False
+        Dim Conn As SqlClient.SqlConnection = Nothing
         Try
-            Dim Conn As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
+            Conn = New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
             Dim Comando As String
             ' Defaults the shared sale type to card when nothing set it before.
             If String.IsNullOrEmpty(ComCLS.FrmVenda) Then
@@ -456,6 +463,8 @@ Public Class FRM_Gerar_Cartoes
         Catch ex As Exception
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
+        Finally
+            If Conn IsNot Nothing Then Conn.Close()
         End Try
     End Function
     ''' <summary>
@@ -730,6 +739,8 @@ Public Class FRM_Gerar_Cartoes
             Try
                 ComCLS.ProcuraCampos("Nome Produto", "Pesável", "Quantidade Venda", "Créditos", "Preço Venda", "Permitir Venda Fracionada", "", "", "", "", ConexaoFuncoesDados, "Execute Produto_Seleciona_Dados_Venda " & Formata_Texto_Dados(txtCodigoIngresso.Text) & "," & Formata_Numerico_Dados(ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja), False)
             Catch ex As Exception
+                ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+                ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
                 Exit Function
             End Try
 
