@@ -329,7 +329,7 @@ Partial Public Class FRM_Inventario
                     dr("Nome Produto") = Produto
                     dr("Unidade 2") = VendaUND
                     dr("Unidade Venda") = VendaUND
-                    dr("Quantidade Contada") = ContadaQTDE
+                    dr("Quantidade Contada") = CDbl2(ContadaQTDE)
                     dr("Quantidade Atual") = CDbl2(AtualQTDE)
                     dr("Diferença") = CDbl2(ContadaQTDE) - CDbl2(AtualQTDE)
                     dr("Fornecedor") = Fornecedor
@@ -349,7 +349,7 @@ Partial Public Class FRM_Inventario
                     dr("Nome Produto") = Produto
                     dr("Unidade 2") = VendaUND
                     dr("Unidade Venda") = CompraUND
-                    dr("Quantidade Contada") = ContadaQTDE
+                    dr("Quantidade Contada") = CDbl2(ContadaQTDE)
                     dr("Quantidade Atual") = CDbl2(AtualQTDE)
                     dr("Diferença") = CDbl2(ContadaQTDE) - CDbl2(AtualQTDE)
                     dr("Fornecedor") = Fornecedor
@@ -452,6 +452,8 @@ Partial Public Class FRM_Inventario
             ' Commits the focused row to the bound table.
             GridView2.UpdateCurrentRow()
         Catch ex As Exception
+            MontaMsgErro(ex.Message, True)
+            MontaInsertErro(ex.Message)
         End Try
     End Sub
     ''' <summary>
