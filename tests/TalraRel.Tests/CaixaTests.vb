@@ -148,6 +148,31 @@ Public Class CaixaTests
         Assert.True(dinheiro = esperado, dinheiro & " <> " & esperado & ": " & String.Join(" / ", mensagens))
     End Sub
 
+    ' The closing's receipts: a cash drop counted with the cash is received once, in the
+    ' DINHEIRO receipt, not again as a receipt of its own
+    <Fact>
+    Public Sub FechamentoRecebeSangriaUmaVez()
+        Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 120, 'TESTE CAIXA', 1, 9, '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
+        Ambiente.Consulta("INSERT INTO [Caixa Local] ([Nº Cupom], [tipo pagamento], [valor total], [Valor Apurado], [sangria], [nº caixa], [Loja], [Informativo_Cancelamento]) VALUES (99909, 'DINHEIRO', 100, 70, 0, '9', 1, 0), (99909, 'SANGRIA DINHEIRO', 30, 30, 1, '9', 1, 0)")
+        IO.Directory.CreateDirectory("C:/Ms/MisterChefNet/PDV/Dados/Fechamentos/Impressos")
+        Config.ConfigUsuarioNome = "TESTE CAIXA"
+        Dim tela As New FRM_Fechamento_Caixa_New
+        Dim fechado As Boolean
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     If Not tela.Visible Then Return
+                                     relogio.Stop()
+                                     fechado = tela.finaliza(True, False)
+                                     tela.Close()
+                                 End Sub
+        relogio.Start()
+        Dim mensagens = Respondendo(Sub() tela.ShowDialog())
+        relogio.Dispose()
+        Assert.True(fechado, String.Join(" / ", mensagens))
+        Dim recebido = Ambiente.Consulta("SELECT SUM([Valor Líquido]) FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA' AND [Nº Caixa] = 9").Rows(0)(0)
+        Assert.Equal(100D, CDec(recebido))
+    End Sub
+
     ' A closing's zipped tape, listed by Caixa ▸ Reimprime Fechamentos, is sent to the
     ' spool again
     <Fact>
