@@ -57,10 +57,10 @@ Public Class FRM_Inventario_Touch
                 Exit Function
             End If
 
-            ' When the lookup returns True the grid is loaded with Remoto False. Otherwise loading
-            ' stops and the form closes.
+            ' When the lookup returns True the grid is loaded with Remoto set from the setting.
+            ' Otherwise loading stops and the form closes.
             If FuncoesDados.ComCLS.ProcuraCampoBD1("Usar Web Service", Configuracoes.Config.ConexaoDadosLocal, "SELECT [Usar Web Service] FROM [Configurações Rede]", False, True) Then
-                Remoto = False
+                Remoto = CBool2(FuncoesDados.ComCLS.Retorno1)
             Else
                 Return False
             End If
