@@ -128,8 +128,7 @@ Sair:
         Return Retorno
     End Function
     ''' <summary>
-    ''' Reloads the grid after a change. In web mode it only clears the grid and returns False, so
-    ''' callers stop at that point. For BotaoInserir this skips moving focus back to txtData.
+    ''' Reloads the grid after a change. In web mode it only clears the grid and returns True.
     ''' </summary>
     Private Function FinalizaGravacao() As Boolean
         Dim Retorno As Boolean = False
@@ -137,6 +136,7 @@ Sair:
         Try
             If Configuracoes.Config.TemWEB Then
                 GridControl1.DataSource = Nothing
+                Retorno = True
                 GoTo Sair
             Else
                 If FiltraGrade(False) = False Then Retorno = False : GoTo Sair
@@ -481,9 +481,7 @@ Sair:
 
             txtCodigoLoja.Text = ComCLS.Retorno1
             txtNomeLoja.Text = ComCLS.Retorno2
-            ' A failed grid refresh still returns True here, so callers see the store choice as
-            ' successful even when the list did not reload.
-            If FinalizaGravacao() = False Then Retorno = True : GoTo Sair
+            If FinalizaGravacao() = False Then Retorno = False : GoTo Sair
             Retorno = True
         Catch ex As Exception
 
