@@ -45,6 +45,7 @@ Public Class FRM_Lista_Cotacoes
             'Limpa Campos
             LimpaCampos()
             Me.cbTipoBusca.SelectedIndex = 1
+            TrocaBusca()
             If Not blnCotacaoSimples Then Me.ColLoja.Visible = False
             Return True
         Catch Ex As Exception
