@@ -170,10 +170,9 @@ Partial Public Class FRM_Lista_Pedidos_Compras
             Cursor = Cursors.WaitCursor
             MontaMsgBox("Pedido eliminado com sucesso !", 1, Config.paf_nome)
 
-            ' This is offered after both the pending and the delivered paths. On the pending path
-            ' the supplier is found only if delivered rows of this order already carry Deletado =
-            ' 1.
-            If MontaMsgBox("Deseja emitir a nota fiscal de devolução da mercadoria ?", 4, Config.paf_nome) = vbYes Then
+            ' This is offered only after the delivered path, which marks the delivered rows
+            ' Deletado = 1.
+            If Not RdPendentes.Checked AndAlso MontaMsgBox("Deseja emitir a nota fiscal de devolução da mercadoria ?", 4, Config.paf_nome) = vbYes Then
                 Cursor = Cursors.WaitCursor
                 Application.DoEvents()
 
