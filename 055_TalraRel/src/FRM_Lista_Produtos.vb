@@ -35,6 +35,7 @@ Public Class FRM_Lista_Produtos
     Private SelecaoBusca As String
     Private NomeColuna As String
     Private FiltraBusca As String
+    Private FocoInicialFeito As Boolean
 #End Region
 
 #Region "Rotinas Componentes"
@@ -598,10 +599,12 @@ Public Class FRM_Lista_Produtos
     End Sub
 
     ''' <summary>
-    ''' This handler runs on every repaint, so focus is pulled back to the subgroup list or the
-    ''' search box each time the form is redrawn, not only when it is first shown.
+    ''' This handler sets focus to the subgroup list or the search box only on the first paint,
+    ''' so later repaints leave focus where the user put it.
     ''' </summary>
     Private Sub FRM_Lista_Produtos_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+        If FocoInicialFeito Then Exit Sub
+        FocoInicialFeito = True
         Select Case TipoBusca
             Case "Cardápio Fracionados"
                 GridControl2.Focus()
