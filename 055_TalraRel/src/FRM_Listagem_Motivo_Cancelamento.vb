@@ -83,7 +83,7 @@ Public Class FRM_Listagem_Motivo_Cancelamento
         CarregaRelatorio = False
 
         ' This label is what the error log records for failures in this routine.
-        UsarCLS.RotinaErro = "ModoCarregamentoGrade"
+        UsarCLS.RotinaErro = "CarregaRelatorio"
 
         Try
 
