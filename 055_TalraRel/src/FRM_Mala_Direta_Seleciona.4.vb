@@ -31,7 +31,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
         Dim iLinha As Integer
         Dim espaco As Integer
         Dim lin_menos As Integer
-        Dim Y As Integer
+        Dim Y, nEtq As Integer
         Dim CurS, LinhaY As Integer
         Dim Gr As BrickGraphics
         Dim IniPrint As Integer
@@ -95,9 +95,9 @@ Partial Public Class FRM_Mala_Direta_Seleciona
                     Gr.BackColor = Color.White
 
 
-                    ' Labels go two per row. The column is chosen by the parity of the grid row
-                    ' index Y, not by how many labels have been printed.
-                    If Y Mod 2 = 0 Then CurX = 0
+                    ' Labels go two per row. The column is chosen by how many labels have been
+                    ' printed, not by the grid row index Y.
+                    If nEtq Mod 2 = 0 Then CurX = 0
                     Gr.DrawRect(New RectangleF(CurX, CurS, TamCol, TamLinha), DevExpress.XtraPrinting.BorderSide.None,
                         System.Drawing.Color.White, Gr.BorderColor)
 
@@ -128,7 +128,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
 
                     ' The right-hand label starts at 333 + 10 = 343, and its text at 346.
                     CurX = TamCol + LinhaY
-                    If Y Mod 2 = 1 Then
+                    If nEtq Mod 2 = 1 Then
                         ' After a right-hand label, the next row starts 83 + 10 = 93 below the
                         ' padded top. For example, the first row uses 0, then 3 while drawing,
                         ' then moves on to 96.
@@ -136,6 +136,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
                     Else
                         CurS = CurS - espaco
                     End If
+                    nEtq = nEtq + 1
                 End If
             Next
 
