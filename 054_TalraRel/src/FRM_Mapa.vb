@@ -11,6 +11,7 @@ Public Class FRM_Mapa
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        Me.ResizeRedraw = True
 
     End Sub
 #End Region
@@ -34,9 +35,9 @@ Public Class FRM_Mapa
 
         Try
 
-            ' The stored address is appended unchanged; Navigate returns before the page loads, so
-            ' load errors are not caught here.
-            AxWebBrowser1.Navigate("http://maps.google.com/maps?q=" & FuncoesDados.ArmazenaEnderecoMapa)
+            ' The stored address is appended URL-encoded; Navigate returns before the page loads,
+            ' so load errors are not caught here.
+            AxWebBrowser1.Navigate("http://maps.google.com/maps?q=" & Uri.EscapeDataString(If(FuncoesDados.ArmazenaEnderecoMapa, "")))
 
             FuncaoOK = True
 
