@@ -320,12 +320,12 @@ LabelRetorne:
                     End If
 
                 Else
-                    ' A named payment form removes only its first matching row and stops. The
-                    ' callers add at most one row per name, so a re-entered amount replaces the
-                    ' old row instead of adding a second one.
+                    ' A named payment form removes every row of that name (cheque instalments and
+                    ' signed accounts add one row each), so a re-entered amount replaces the old
+                    ' rows instead of adding to them.
                     If ListaDetalhesTouch.Items(i).Text.ToString = FormaPgto Then
                         ListaDetalhesTouch.Items.RemoveAt(i)
-                        Exit For
+                        GoTo LabelRetorne
                     End If
                 End If
 
