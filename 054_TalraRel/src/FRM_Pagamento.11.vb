@@ -55,9 +55,8 @@ Partial Public Class FRM_Pagamento
                 ' Cancelling the installment screen leaves the cheque unchosen.
                 If TelaParcelasPagamento(txtCheque.Text, ChequeParcelaQTDE) = False Then Return False
                 ' ChequeParcelaQTDE holds the 1–12 answer as a string and is converted
-                ' implicitly for the bound. The loop also reads ChequeArray(0), while the
-                ' single-cheque path below only fills index 1.
-                For i As Integer = 0 To ChequeParcelaQTDE
+                ' implicitly for the bound. The instalments are ChequeArray(1) onwards.
+                For i As Integer = 1 To ChequeParcelaQTDE
                     ValorTotal += C_decCampo(ChequeArray(i).ChequeValor)
                 Next
                 ' The typed cheque amount is replaced by the sum of the installments entered.
