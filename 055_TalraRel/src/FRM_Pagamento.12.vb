@@ -115,17 +115,15 @@ Partial Public Class FRM_Pagamento
 
                 For Posicao = 0 To Datas.Tables(0).Rows.Count - 1
                     ' Undoes the earlier redemptions. Each row is walked once per mark in [Abateu
-                    ' Ponto]: its price is added back and the mark is decremented once. Example: a
-                    ' row with 2 marks and price 12,50 returns 25,00 and ends at 0. The loop bound
-                    ' is read once, before the loop starts.
+                    ' Ponto]: the mark is decremented once and, when that succeeds, its price is
+                    ' added back. Example: a row with 2 marks and price 12,50 returns 25,00 and ends
+                    ' at 0. The loop bound is read once, before the loop starts.
                     For Loop1 = 1 To Datas.Tables(0).Rows(Posicao).Item("Abateu Ponto")
                         If Not IsDBNull(Datas.Tables(0).Rows(Posicao).Item("Abateu Ponto")) And Not IsDBNull(Datas.Tables(0).Rows(Posicao).Item("Preço")) Then
                             Try
-                                dblDescontoWEB = C_dblCampo(dblDescontoWEB) + C_dblCampo(Datas.Tables(0).Rows(Posicao).Item("Preço"))
-                            Catch ex As Exception
-                            End Try
-                            Try
-                                Call UsarCLS.InserirAtualizaRegistro(UsarCLS.ConexaoDados, "UPDATE [Movimentação] SET [Abateu Ponto] = [Abateu Ponto] - 1 WHERE [Mesa] = " & UsarCLS.C_numCampo(Mesa, False) & " AND [Contador Inteiros] = " & Datas.Tables(0).Rows(Posicao).Item("Contador Inteiros"), False)
+                                If UsarCLS.InserirAtualizaRegistro(UsarCLS.ConexaoDados, "UPDATE [Movimentação] SET [Abateu Ponto] = [Abateu Ponto] - 1 WHERE [Mesa] = " & UsarCLS.C_numCampo(Mesa, False) & " AND [Contador Inteiros] = " & Datas.Tables(0).Rows(Posicao).Item("Contador Inteiros"), False) Then
+                                    dblDescontoWEB = C_dblCampo(dblDescontoWEB) + C_dblCampo(Datas.Tables(0).Rows(Posicao).Item("Preço"))
+                                End If
                             Catch ex As Exception
                             End Try
                         End If
@@ -296,21 +294,22 @@ Partial Public Class FRM_Pagamento
                     ' updated inside this loop, so every unit is checked against the same total.
                     If C_dblCampo(Datas.Tables(0).Rows(Posicao).Item("Pontos Para Troca")) <= C_dblCampo(Ponto) And C_dblCampo(C_dblCampo(FidelidadeWEB) + C_dblCampo(Datas.Tables(0).Rows(Posicao).Item("Preço"))) <= C_dblCampo(txtTotal.Text) Then
                         Try
-                            FidelidadeWEB = C_dblCampo(FidelidadeWEB) + C_dblCampo(Datas.Tables(0).Rows(Posicao).Item("Preço"))
-                        Catch ex As Exception
-                        End Try
-                        Try
-                            clFldUsado = C_dblCampo(clFldUsado) + C_dblCampo(Datas.Tables(0).Rows(Posicao).Item("Pontos Para Troca"))
-                        Catch ex As Exception
-                        End Try
-                        Try
-                            ' Ponto is decreased on every redemption, so later units are compared
-                            ' with the points left over, not the original balance.
-                            Ponto = C_dblCampo(Ponto) - C_dblCampo(Datas.Tables(0).Rows(Posicao).Item("Pontos Para Troca"))
-                        Catch ex As Exception
-                        End Try
-                        Try
-                            Call UsarCLS.InserirAtualizaRegistro(UsarCLS.ConexaoDados, "UPDATE [Movimentação] SET [Abateu Ponto] = [Abateu Ponto] + 1 WHERE [Mesa] = " & UsarCLS.C_numCampo(Mesa, False) & " AND [Contador Inteiros] = " & Datas.Tables(0).Rows(Posicao).Item("Contador Inteiros"), False)
+                            If UsarCLS.InserirAtualizaRegistro(UsarCLS.ConexaoDados, "UPDATE [Movimentação] SET [Abateu Ponto] = [Abateu Ponto] + 1 WHERE [Mesa] = " & UsarCLS.C_numCampo(Mesa, False) & " AND [Contador Inteiros] = " & Datas.Tables(0).Rows(Posicao).Item("Contador Inteiros"), False) Then
+                                Try
+                                    FidelidadeWEB = C_dblCampo(FidelidadeWEB) + C_dblCampo(Datas.Tables(0).Rows(Posicao).Item("Preço"))
+                                Catch ex As Exception
+                                End Try
+                                Try
+                                    clFldUsado = C_dblCampo(clFldUsado) + C_dblCampo(Datas.Tables(0).Rows(Posicao).Item("Pontos Para Troca"))
+                                Catch ex As Exception
+                                End Try
+                                Try
+                                    ' Ponto is decreased on every redemption, so later units are compared
+                                    ' with the points left over, not the original balance.
+                                    Ponto = C_dblCampo(Ponto) - C_dblCampo(Datas.Tables(0).Rows(Posicao).Item("Pontos Para Troca"))
+                                Catch ex As Exception
+                                End Try
+                            End If
                         Catch ex As Exception
                         End Try
                     End If
